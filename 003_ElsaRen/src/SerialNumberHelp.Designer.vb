@@ -1,0 +1,51 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SerialNumberHelp
+    Inherits System.Windows.Forms.Form
+
+    'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows Form 디자이너에 필요합니다.
+    Private components As System.ComponentModel.IContainer
+
+    '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
+    '수정하려면 Windows Form 디자이너를 사용하십시오.  
+    '코드 편집기를 사용하여 수정하지 마십시오.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SerialNumberHelp))
+        Me.web = New System.Windows.Forms.WebBrowser
+        Me.SuspendLayout()
+        '
+        'web
+        '
+        Me.web.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.web.Location = New System.Drawing.Point(0, 0)
+        Me.web.MinimumSize = New System.Drawing.Size(20, 20)
+        Me.web.Name = "web"
+        Me.web.Size = New System.Drawing.Size(992, 566)
+        Me.web.TabIndex = 0
+        '
+        'SerialNumberHelp
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(992, 566)
+        Me.Controls.Add(Me.web)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "SerialNumberHelp"
+        Me.Text = "제품번호 보는방법"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents web As System.Windows.Forms.WebBrowser
+End Class

@@ -1,0 +1,4 @@
+Partial Class BriveLix
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,566 @@
+Imports FarPoint.Win.Spread
+
+Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
+
+
+    ''' <summary>
+    ''' Handles the print button by building an invoice or quotation preview for customer mCust over
+    ''' the chosen date range. Layout 8 and the fixed nine-item option hand off to their own
+    ''' routines and return. Otherwise the saved layout string is parsed into column definitions on
+    ''' a new frmPRINT, every year's transaction table is read into one DataTable, and that table is
+    ''' sorted and walked once. Sales rows are merged into parallel arrays and written as sheet
+    ''' rows, while payment rows are summed into byx and queued in bzy. Opening and closing balances
+    ''' are then read, and the finishing routine for the layout runs before the preview is shown.
+    ''' </summary>
+    Private Sub 출력_양식(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt인쇄.Click
+
+        Dim 출력순번 As Integer
+        Dim 문자열 As String
+        Dim 양식끝번호 As String
+
+
+        Dim i, j, K, L, M As Integer
+        Dim ii As Integer
+        Dim tmpSTR, tmpSTR2 As String
+        Dim calLENGTH As Integer
+        Dim tmpDATE As String
+        Dim strDTP As String
+        Dim str출력값조정 As String()
+        ' Both period bounds are turned into text before DemoCheck runs, and a False result
+        ' returns before the cursor changes, so nothing needs restoring.
+        byq = DTOC(dt1.Value)
+        byr = DTOC(dt2.Value)
+        If DemoCheck(byq, byr, bys, byt) = False Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+
+        ' bzu is the 1-based layout number (combo index 0 gives 1), and every later branch is
+        ' chosen by it.
+        bzu = cb양식.SelectedIndex + 1
+        Dim tmp거래처코드 As Integer = 0
+        ' And does not short-circuit, so VIP유료(False) is evaluated even when mCust or
+        ' config.svRCOMP is zero.
+        If mCust > 0 And config.svRCOMP > 0 And VIP유료(False) Then
+            tmp거래처코드 = GuraeRead("사업장", mCust)
+            If tmp거래처코드 > 0 Then
+                cfg("사업장통합거래처번호", tmp거래처코드)
+            End If
+        End If
+
+        Select Case bzu
+            ' Layout 8 runs only after VIP유료(True) succeeds, and F경남정보통신 produces all of its
+            ' output.
+            Case 8
+                If VIP유료(True) = False Then Exit Sub
+                F경남정보통신()
+                Exit Sub
+        End Select
+        ' The fixed nine-item option only affects layouts 1 to 3; other layouts ignore the
+        ' checkbox.
+        If ck항목9개고정.Checked = True AndAlso bzu <= 3 Then
+            F표준간결()
+            Exit Sub
+        End If
+
+        ' FF is the item table: FF(0, 0) holds the default layout string, and a row indexed by
+        ' item number holds the item name in column 1 and further attributes in columns 2, 4 and
+        ' 5.
+        Dim FF As Array = F016_청구서견적서(16, False)
+
+
+        양식끝번호 = "청구서.견적서끝번호"
+        Dim Key양식여백문자열 = "양식여백문자열"
+
+
+        Dim tmpSQL As String = ""
+
+
+        cbe = New frmPRINT
+        Dim ItemValue As Decimal
+
+
+        ' The default sheet fpS is removed so the sheet added later becomes Sheets(0), which the
+        ' row loop appends to.
+        al독립폼.Add(New Object() {cbe, ""})
+        cbe.fp.Sheets.Remove(cbe.fpS)
+        cbe.is엑셀헤더표시 = False
+
+        cbe.p이메일거래처 = mCust
+        cbe.p상호 = GuraeRead("상호", mCust)
+        cbe.p휴대폰 = GuraeRead("휴대폰", mCust)
+
+        If bzu = 5 Then
+            ' Layout 5 skips layout-string parsing, and F태성바인텍 is called again with stage 2 after
+            ' the connection opens and stage 3 after the rows are read.
+            F태성바인텍(1)
+        Else
+            문자열 = cfgRead(양식끝번호, FF(0, 0))
+            ' An empty or non-numeric saved value makes Val return 0, so the default layout string
+            ' FF(0, 0) is used instead.
+            If Val(SUBS(문자열, 1, 2)) = 0 Then 문자열 = FF(0, 0)
+            If bzu = 7 Then
+                ' Layout 7 has a built-in layout string only when cfgFWORK is 38; any other
+                ' setting shows a message and stops after restoring the cursor.
+                If cfgFWORK = 38 Then
+                    문자열 = "19 1 272 36 12 12 64 44 8 08 12 09 10 13 83 1 12 17 8 72 16 12 18 12 20 12 26 12 29 2 19 2 144 0 8 0 13 0 16 0 18 0 21 2 31 2 48 2 87 4 87 3 90 0 90 1 90 2 90 3 90 4 90"
+                Else
+                    Me.Cursor = Cursors.Arrow
+                    SIGN("대용라벨양식이 설정되어 있지 않습니다.", 2)
+                    Exit Sub
+                End If
+                cbe.Text = "대용라벨 사용자출력"
+                cbe.Title = "대용라벨 사용자출력"
+            Else
+                ' A non-empty saved margin text becomes the title cbg; otherwise a fixed caption
+                ' is used, and cbg is also written into cell (0, 0) below.
+                If cfgRead(Key양식여백문자열, "") <> "" Then
+                    cbg = TRIM(cfgRead(Key양식여백문자열, ""))
+                Else
+                    cbg = "견적서,청구서 출력"
+                End If
+                cbe.MeText양식여백 = cbg
+                cbe.Text = cbg & " - " & lb거래처.Text & " - " & YEAR4(byq) & " ~ " & YEAR4(byr)
+                cbe.Title = cbe.Text
+            End If
+            Dim 항목수 As Integer
+            항목수 = Val(SUBS(문자열, 1, 2))
+            ' CHK_FORM checks the item count against the size of FF before any columns are built;
+            ' on failure the cursor is restored and nothing is shown.
+            If CHK_FORM(항목수, FF.GetUpperBound(0), 문자열) = False Then
+                Me.Cursor = Cursors.Arrow
+                Exit Sub
+            End If
+            ' spFIELD holds one row per output column with five slots: item name, alignment
+            ' marker, FF columns 5 and 2, and the zero-based item number.
+            ReDim cbe.spFIELD(항목수 - 1, 4)
+
+            myFps.ColumnCount = 항목수
+            Dim SUB순번 As Integer
+            For ii = 1 To 항목수
+                ' Item numbers are two-character fields placed every four characters after the
+                ' count: column 1 reads position 3, column 2 reads position 7, column 3 reads
+                ' position 11.
+                SUB순번 = Val(SUBS(문자열, 4 * ii - 1, 2))
+                cbe.spFIELD(ii - 1, 0) = FF(SUB순번, 1)
+                myFps.ColumnHeader.Cells(0, ii - 1).Text = FF(SUB순번, 1)
+                myFps.ColumnHeader.Cells(0, ii - 1).HorizontalAlignment = CellHorizontalAlignment.Center
+                If ii = 1 Then
+                    ' The first column always gets an empty marker, so its data cells are
+                    ' left-aligned by the row loop, while the other columns take their marker from
+                    ' FF.
+                    cbe.spFIELD(ii - 1, 1) = ""
+                Else
+                    cbe.spFIELD(ii - 1, 1) = FF(SUB순번, 4)
+                End If
+                cbe.spFIELD(ii - 1, 2) = FF(SUB순번, 5)
+                cbe.spFIELD(ii - 1, 3) = FF(SUB순번, 2)
+                cbe.spFIELD(ii - 1, 4) = SUB순번 - 1
+            Next
+            ' Loads renamed headers into spFIELD항목변경, which replace the default header text in row
+            ' 8.
+            cbe.F항목변경값불러오기(양식끝번호, 0)
+            ' At least four columns are required because rows 2 to 7 span columns 0–2 on the left
+            ' and column 3 onward on the right.
+            If myFps.ColumnCount < 4 Then
+                Me.Cursor = Cursors.Arrow
+                SIGN("적용할 수 있는 항목이 부족합니다.", 2)
+                Exit Sub
+            End If
+            For ii = 2 To 7
+                myFps.Cells(ii, 0).ColumnSpan = 3
+                myFps.Cells(ii, 0).HorizontalAlignment = CellHorizontalAlignment.Left
+                ' The right block spans every remaining column; with 6 columns it covers columns 3
+                ' to 5.
+                myFps.Cells(ii, 3).ColumnSpan = myFps.ColumnCount - 3 : myFps.Cells(ii, 3).HorizontalAlignment = CellHorizontalAlignment.Right
+            Next
+            myFps.DefaultStyle.CellType = TxtCell
+            myFps.Cells(0, 0).Text = cbg
+            If ck기간표시.Checked = True Then
+                myFps.Cells(2, 0).Text = " (" & YEAR4(byq) & " - " & YEAR4(byr)
+            Else
+                myFps.Cells(2, 0).Text = ""
+            End If
+            myFps.Cells(2, 3).Font = myFps.Cells(2, 0).Font
+
+            ' The right block of row 2 shows dt3 in the chosen style: full date with weekday, year
+            ' and month, year only, a blank form label, or nothing.
+            Select Case cb일자표시.SelectedIndex + 1
+                Case 1 '일자 + 요일
+                    myFps.Cells(2, 3).Text = DTOC4(dt3.Value) + " (" + YOIL(dt3.Value) + ")"
+                Case 2 '년월
+                    myFps.Cells(2, 3).Text = dt3.Value.Year & "년 " & dt3.Value.Month & "월"
+                Case 3 '년
+                    myFps.Cells(2, 3).Text = dt3.Value.Year & "년"
+                Case 4
+                    myFps.Cells(2, 3).Text = "작성일 : 년/월/일"
+                Case 5
+                    myFps.Cells(2, 3).Text = ""
+            End Select
+
+            myFps.Cells(3, 0, 3, myFps.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+            myFps.Cells(3, 0).VerticalAlignment = CellVerticalAlignment.Center
+            myFps.Cells(3, 0).Text = lb거래처.Text + " 님"
+            myFps.Cells(5, 0).Text = " 아래와 같이 청구합니다."
+            myFps.Cells(6, 0).Text = ""
+            myFps.Cells(7, 0).VerticalAlignment = CellVerticalAlignment.Center
+
+            ' The thick bottom border on row 7 separates the title block from the column header
+            ' row 8.
+            myFps.Cells(7, 0, 7, myFps.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 2, False, False, False, True)
+
+            For i = 0 To myFps.ColumnCount - 1
+                ' Row 8 repeats the column headers as ordinary cells so they print with the body,
+                ' and a non-empty renamed header takes their place.
+                myFps.Columns.Get(i).CellType = TxtCell : myFps.Cells(8, i).Text = myFps.ColumnHeader.Cells(0, i).Text
+                If cbe.spFIELD항목변경.Length > 0 Then
+                    If cbe.spFIELD항목변경(i) <> "" Then myFps.Cells(8, i).Text = cbe.spFIELD항목변경(i)
+                End If
+                myFps.Cells(8, i).BackColor = Color.WhiteSmoke : myFps.Cells(8, i).HorizontalAlignment = CellHorizontalAlignment.Center
+            Next
+
+            MainUt.F견적서청구서폰트(myFps, 1)
+            ' A clone of myFps is added, so data rows are appended to cbe.fp.Sheets(0) while myFps
+            ' itself stays unchanged.
+            cbe.fp.Sheets.Add(fpClone(myFps))
+            cbe.is공급자인쇄 = True
+        End If
+        cbe.is견적서 = True
+        cbe.is청구서 = True
+        cbe.is외곽선 = False : cbe.is그리드 = False : cbe.is스킨 = False
+        cbe.c팩스번호 = bzt.Trim()
+        cbe.c환경폭디폴트 = "150"
+        cbe.c환경줄디폴트 = "40"
+        cbe.c환경폰트디폴트 = "Gulim"
+        cbe.c도장디폴트 = "도장"
+
+        ' Layout 4 is refused here with a message; for all other layouts strDTP excludes records
+        ' whose 업무구분 equals it.
+        If bzu = 4 Then
+            strDTP = "세금계산서"
+            Me.Cursor = Cursors.Arrow
+            SIGN("해당양식의 출력을 지원하지 않습니다.", 2)
+            Exit Sub
+        Else
+            strDTP = "유통밴드"
+        End If
+
+
+        ' Totals are reset so repeated clicks do not add to the previous run.
+        byv = 0 : byw = 0 : byx = 0 : byy = 0 : byz = 0
+
+        ' Emptying bzk makes StrASCAN match only lines merged in this run.
+        ReDim bzk(-1), bzg(-1), bzh(-1), bzi(-1), bzj(-1), bzn(-1)
+
+        ' The connection stays open through the row loop, which calls F대분류명 with it, and through
+        ' the balance reads, and closes at the end or when a fill fails.
+        byj.Open() : ParentsConfig(byj)
+        Select Case bzu
+            Case 5
+                F태성바인텍(2)
+            Case 6
+                F장미(True)
+        End Select
+        bzy = New ArrayList
+        bzx = New ArrayList
+        bym = New System.Data.DataTable
+
+        ' With the until-now option, the query end moves to the virtual clock and the year loop is
+        ' extended to that clock's year by overwriting byt.
+        If ck기간입금액_현재.Checked = True Then
+            tmpDATE = DTOC(config.x가상시계) : byt = config.x가상시계.Year
+        Else
+            tmpDATE = byr
+        End If
+
+        ' Each year lives in its own table named with cYY(i), and every fill appends to the same
+        ' bym. OleDb binds ? parameters by position, so the five AddWithValue calls must keep the
+        ' placeholder order.
+        For i = bys To byt
+            tmpSQL = "SELECT APTHEAD.거래일자 AS 거래일자 ,상품명 AS 내품명,비고 AS 내비고 , APTHEAD.루틴구분 AS 루틴구분 ,수량 AS 내수량 ,단가 AS 내단가, 판매단가 AS 판매단가, 판매거래처코드 AS 판매거래처코드,거래처코드 AS 매입거래처코드,상품코드 AS 상품코드, 규격 AS 규격, 거래순번 AS 거래순번 ,금액 AS 내금액, 부가세 AS 부가세 FROM APTLIST" & cYY(i) &
+                " AS APTLIST,APTHEAD WHERE APTHEAD.일련번호 = APTLIST.일련번호 AND (APTHEAD.루틴구분 = 1 OR APTHEAD.루틴구분 = 3  OR APTHEAD.루틴구분 = 5 OR APTHEAD.루틴구분 = 11 OR APTHEAD.루틴구분 = 12 OR APTHEAD.루틴구분 = 28 OR APTHEAD.루틴구분 = 22) AND APTHEAD.업무구분 <> ?" &
+                " AND (판매거래처코드 = ?" &
+                " OR 거래처코드 = ?" &
+                ") AND (APTHEAD.거래일자>=?" &
+                ") AND (APTHEAD.거래일자<=?" &
+                ")"
+            byk = New OleDb.OleDbDataAdapter(tmpSQL, byj)
+            byk.SelectCommand.Parameters.AddWithValue("@업무구분", strDTP)
+            byk.SelectCommand.Parameters.AddWithValue("@판매거래처코드", mCust)
+            byk.SelectCommand.Parameters.AddWithValue("@거래처코드", mCust)
+            byk.SelectCommand.Parameters.AddWithValue("@시작일자", byq)
+            byk.SelectCommand.Parameters.AddWithValue("@종료일자", tmpDATE)
+
+            Try
+                ' A failed fill closes the connection and returns, and the preview form is not
+                ' shown.
+                byk.Fill(bym)
+            Catch e As Exception
+                byj.Close()
+                Me.Cursor = Cursors.Arrow
+                MsgBox(e.Message)
+                Exit Sub
+            End Try
+
+        Next i
+        byo = New DataView(bym)
+        byo.RowStateFilter = DataViewRowState.CurrentRows
+        ' Sorting by date and then routine code puts same-day records in ascending routine order
+        ' before the loop reads them.
+        byo.Sort = "거래일자, 루틴구분"
+
+        If ck기간입금액_현재.Checked = True Then
+            bzz = 0
+            ' Records after the period end exist only because the end date was extended, and they
+            ' count as payments in byx and bzz without being listed. The text comparison relies on
+            ' DTOC producing dates that sort as text.
+            byo.RowFilter = "거래일자> '" & byr & "'"
+            For j = 0 To byo.Count - 1
+                cac = byo(j)("루틴구분")
+                cag = byo(j)("판매거래처코드")
+                cah = byo(j)("매입거래처코드")
+                cam = byo(j)("내금액")
+                can = byo(j)("부가세")
+                ' Routine 5 always counts; routine 11 counts only when the customer is the selling
+                ' side, and 12 and 28 only when it is the buying side. Routine 11 adds VAT, so
+                ' 100,000 plus 10,000 counts as 110,000, while the others count the amount alone.
+                If (cac = 5) Or (cac = 11 And mCust = cag) Or (cac = 12 And mCust = cah) Or (cac = 28 And mCust = cah) Then
+                    If cac = 11 Then
+                        ItemValue = cam + can
+                    Else
+                        ItemValue = cam
+                    End If
+                    byx = byx + ItemValue
+                    bzz = bzz + ItemValue
+                End If
+            Next j
+            ' Narrows the view back to the period so the main loop sees no extended records.
+            byo.RowFilter = "거래일자 <= '" & byr & "' "
+        End If
+
+
+        For j = 0 To byo.Count - 1
+            cao = byo(j)("거래일자")
+            cab = byo(j)("일련번호")
+            cac = byo(j)("루틴구분")
+            cag = byo(j)("판매거래처코드")
+            cah = byo(j)("매입거래처코드")
+            cae = byo(j)("상품코드")
+            caj = byo(j)("내단가")
+            cak = byo(j)("판매단가")
+            cal = byo(j)("내수량")
+            cam = byo(j)("내금액")
+            can = byo(j)("부가세")
+            cap = byo(j)("규격")
+            caf = byo(j)("거래순번")
+            cad = CType(NullToNum(byo(j)("비고")), Integer)
+
+            ' Routines 1, 3 and 22 are the sales lines: byv sums amounts, byy sums unit prices and
+            ' byw sums VAT.
+            If (cac = 1) Or (cac = 3) Or (cac = 22) Then
+                byv = byv + cam : byy = byy + caj : byw = byw + can
+                ' The merge key is the product code and the quantity, each padded to 10
+                ' characters. Two rows for product 123 with quantity 2 and amount 2,000 each
+                ' become one entry with quantity 2 and amount 4,000, keeping the first row's name
+                ' and remark.
+                k = StrASCAN(bzk, drSTR(cae, 10) + drSTR(cal, 10))
+                If k = -1 Then
+                    arrStrADD(bzk, drSTR(cae, 10) + drSTR(cal, 10))
+                    arrStrADD(bzl, NullToStr(byo(j)("내품명")))
+                    arrStrADD(bzm, NullToStr(byo(j)("내비고")))
+                    arrStrADD(bzn, "")
+                    arrDecADD(bzg, caj)
+                    arrDecADD(bzh, cak)
+                    arrDecADD(bzi, cal)
+                    arrDecADD(bzj, cam)
+                Else
+                    bzg(k) = bzg(k) + caj : bzh(k) = bzh(k) + cak : bzj(k) = bzj(k) + cam
+                End If
+                '--------------------------------------------------------
+                If bzu = 5 Then
+                    ' Layout 5 also groups by date plus cad padded to 10, keeping summed amount,
+                    ' VAT and total in bzx.
+                    tmpSTR2 = cao & drSTR(cad, 10)
+                    k = altASCAN(bzx, tmpSTR2)
+                    If k = -1 Then
+                        bzx.Add(New Object() {tmpSTR2, cam, can, cam + can})
+                    Else
+                        bzx(k)(1) = bzx(k)(1) + cam
+                        bzx(k)(2) = bzx(k)(2) + can
+                        bzx(k)(3) = bzx(k)(3) + cam + can
+                    End If
+                End If
+
+                '--------------------------------------------------------
+
+            End If
+
+            ' Payment rows use the same rule as the extended-period check, and each one is queued
+            ' in bzy with its date, routine and value for the finishing routine.
+            If (cac = 5) Or (cac = 11 And mCust = cag) Or (cac = 12 And mCust = cah) Or (cac = 28 And mCust = cah) Then
+                If (cac = 11) Then
+                    ItemValue = cam + can
+                Else
+                    ItemValue = cam
+                End If
+
+                byx = byx + ItemValue
+                bzy.Add(New Object() {cao, cac, ItemValue})
+            End If
+            ' Every sales row gets its own sheet row except on layouts 4 and 5; when cfgFWORK is
+            ' 38, rows with product code 96 are left out.
+            If ((cac = 1) Or (cac = 3) Or (cac = 22)) And bzu <> 4 And bzu <> 5 And (cfgFWORK <> 38 Or (cfgFWORK = 38 And cae <> 96)) Then
+
+                With cbe.fp.Sheets(0)
+                    .RowCount = .RowCount + 1
+                    L = .RowCount - 1
+                    ' The item name in spFIELD picks the cell content, and Select Case runs only
+                    ' the first Case that matches.
+                    For M = 0 To cbe.spFIELD.GetUpperBound(0)
+                        If cbe.spFIELD(M, 1) = "" Then
+                            .Cells(L, M).HorizontalAlignment = CellHorizontalAlignment.Left
+                        Else
+                            .Cells(L, M).HorizontalAlignment = CellHorizontalAlignment.Right
+                        End If
+                        문자열 = cbe.spFIELD(M, 0)
+                        Select Case 문자열
+                            Case "거래일자"
+                                .Cells(L, M).Text = YEAR4(cao)
+                            Case "일자"
+                                .Cells(L, M).Text = STRT(cao, "-", "")
+                            Case "상품코드"
+                                .Cells(L, M).Text = cae
+                            Case "대분류"
+                                .Cells(L, M).Text = F대분류명(byj, byo(j)("상품코드"), 0)
+                            Case "품명"
+                                .Cells(L, M).Text = NullToStr(byo(j)("내품명"))
+                            Case "비고"
+                                .Cells(L, M).Text = NullToStr(byo(j)("내비고"))
+                            Case "순번"
+                            Case "규격", "규격명"
+                                .Cells(L, M).Text = cap
+                            Case "단가"
+                                .Cells(L, M).Text = TRA(caj, xxPICEA)
+                            Case "판매단가"
+                                .Cells(L, M).Text = TRA(cak, xxPICEA)
+                            Case "수량"
+                                .Cells(L, M).Text = TRA(cal, xxPICPR)
+                            Case "금액"
+                                .Cells(L, M).Text = TRG(cam, xxPICGUM)
+                            Case "부가세"
+                                .Cells(L, M).Text = TRG(can, xxPICGUM)
+                            Case "계산서금액"
+                                .Cells(L, M).Text = TRG(cam + can, xxPICGUM)
+                            Case "규격"
+                                .Cells(L, M).Text = NullToStr(byo(j)("규격"))
+                            Case "규격2"
+                                .Cells(L, M).Text = NullToStr(byo(j)("규격2"))
+                            Case "사이즈"
+                                .Cells(L, M).Text = NullToStr(byo(j)("규격1"))
+                            Case "속성"
+                                .Cells(L, M).Text = NullToStr(byo(j)("규격2"))
+                            Case "순번"
+                                출력순번 = 출력순번 + 1
+                                .Cells(L, M).Text = drSTR(출력순번, 4)
+                            Case "규격1", "규격2", "규격3"
+                                ' The spec text is split on "/" and the array is padded to three
+                                ' slots, so "A4/80g" gives "A4", "80g" and an empty third part.
+                                str출력값조정 = Split(cap, "/", , vbBinaryCompare)
+                                ReDim Preserve str출력값조정(2)
+                                Select Case 문자열
+                                    Case "규격1"
+                                        .Cells(L, M).Text = str출력값조정(0)
+                                    Case "규격2"
+                                        .Cells(L, M).Text = str출력값조정(1)
+                                    Case "규격3"
+                                        .Cells(L, M).Text = str출력값조정(2)
+                                End Select
+                            Case "구분"
+                                .Cells(L, M).Text = STRT(cao, "-", "")
+                            Case "순번"
+                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("매출액")), xxPICPR)
+                            Case "순번"
+                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("전잔고")), xxPICPR)
+                            Case "순번"
+                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("입금액")), xxPICPR)
+                            Case "순번"
+                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("후잔고")), xxPICPR)
+                            Case "전표번호", "No"
+                                ' F자유규격 returns a pair; element 0 fills the 전표번호 column and
+                                ' element 1 fills the No column.
+                                tmpSTR = NullToStr(byo(j)("전표번호"))
+                                tmpSTR2 = cap
+                                If 문자열 = "전표번호" Then
+                                    .Cells(L, M).Text = MainUt.F자유규격(tmpSTR, tmpSTR2)(0)
+                                Else
+                                    .Cells(L, M).Text = MainUt.F자유규격(tmpSTR, tmpSTR2)(1)
+                                End If
+                            Case "이미지길이"
+                                calLENGTH = CType(NullToNum(byo(j)("비고")), Integer)
+                                .Cells(L, M).Text = MainUt.Ea2Box(calLENGTH, caj, True)
+                            Case "이미지"
+                                .Cells(L, M).Text = TRA(ItemRead("작업칼라", (cae)), xxPICPR)
+                            Case "용지색"
+                                .Cells(L, M).Text = TRA(ItemRead("용지색", (cae)), xxPICPR)
+                            Case "지질"
+                                .Cells(L, M).Text = TRA(ItemRead("지질", (cae)), xxPICPR)
+                            Case "평량"
+                                .Cells(L, M).Text = TRA(ItemRead("평량", (cae)), xxPICPR)
+                            Case "판형"
+                                .Cells(L, M).Text = TRA(ItemRead("판형", (cae)), xxPICPR)
+                            Case "인쇄도수"
+                                .Cells(L, M).Text = TRA(ItemRead("인쇄도수", (cae)), xxPICPR)
+                            Case SaName("로트")
+                                .Cells(L, M).Text = NullToStr(byo(j)("로트"))
+                            Case "제작사양"
+                                .Cells(L, M).Text = KSTR2(cac, caj)
+                            Case "전표비고"
+                                .Cells(L, M).Text = GTIT전표비고(cbq, YEAR4(cao), cab, cac, cag, "")
+
+                        End Select
+                    Next M
+                End With
+            End If
+
+        Next j
+        '---------------------------------------------------
+
+
+        bza = CUSTJAN_DATE(byj, byr, , mCust)
+        ' bzv is the day before the period start, so bzw is the balance carried into the period
+        ' and bza is the balance at its end; a period starting on the 1st reads the last day of
+        ' the previous month.
+        bzv = DTOC(CTOD(YEAR4(byq)).AddDays(-1))
+        bzw = CUSTJAN_DATE(byj, bzv, , mCust)
+        byj.Close()
+
+        ' The finishing routine depends on the layout: layouts 1 to 3 and 6 use F표준, while 5 and 7
+        ' use their own routines.
+        Select Case bzu
+            Case 4
+                F유통밴드()
+                Me.Cursor = Cursors.Arrow
+                Exit Sub
+            Case 5
+                F태성바인텍(3)
+            Case 7
+                F대용라벨(False)
+            Case Else
+                F표준()
+        End Select
+        Me.Cursor = Cursors.Arrow
+
+        ' The preview opens inside the main MDI window unless the 상단막대출력 setting is non-zero, in
+        ' which case it opens as its own window.
+        If cfg숫자("출력디폴트", "상단막대출력") = 0 Then
+            cbe.MdiParent = config.n메인폼
+        End If
+
+
+        cbe.Show()
+
+
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,644 @@
+''' <summary>
+''' Keeps carried-over stock per branch and item, as stock rows plus the quantity effect of the
+''' year's transactions, and turns it into fixed-width text for the sheet's branch columns. abgw
+''' reads the branch slots from configuration and builds one header caption per branch. It then
+''' calls abgx to load custstock rows into abgc (and into abgd for box type 2), and
+''' abgz/abgy/abha/abhb to add transaction quantities onto those rows. F지점재고값 and the related value
+''' functions then read abgc or abgd through the CUST_ITEMCODE-sorted view, always in abgr order.
+''' Call the Fis… checks before abgw, and call the header and value functions only after abgw or
+''' F지점현재고산출 has filled the tables.
+''' </summary>
+Public Class C매장재고
+    ''' <summary>
+    ''' The first two characters of ddate조건 pick the yearly table suffix, and the whole value
+    ''' becomes a TDATE cutoff in abgy. When pis월별재고산출 is set, TDATE is also loaded and quantities
+    ''' are split into twelve CUST_WAMT01..CUST_WAMT12 columns.
+    ''' </summary>
+    Public ddate조건 As String = "", pis월별재고산출 As Boolean
+    Private abga As Dr_Web
+    Public cReturn(3) As Decimal
+
+    ''' <summary>
+    ''' abgb holds the loaded transaction rows, abgc the box type 1 stock rows and abgd the box type
+    ''' 2 rows. abge and abgf are set by the Fis… checks, and abgf gates abgw.
+    ''' </summary>
+    Private abgb As New DataTable, abgc As DataTable, abgd As DataTable, abge As Boolean, abgf As Boolean
+    ''' <summary>
+    ''' abgh supplies the ITEMCODE filter list, and abgi is searched by item code for ITEMGROUP and
+    ''' BRATE. abgj is the sheet that gets restyled, and abgk resolves column positions by name.
+    ''' </summary>
+    Private abgg As Boolean, abgh As DataTable, abgi As DataView, abgj As FarPoint.Win.Spread.SheetView, abgk As fp유틸
+    ''' <summary>
+    ''' abgl is the comma list of branch codes, abgn flags used config slots, and abgo/abgp/abgq are
+    ''' the stacked header captions for the three branch columns.
+    ''' </summary>
+    Private abgl As String, abgm As String, abgn(400) As Boolean, abgo As String, abgp As String, abgq As String
+    ''' <summary>
+    ''' abgr fixes branch order for every text segment, abgs collects item groups, abgt is an extra
+    ''' SQL filter clause, and abgu/abgv are comma lists matched against CUST and CUST2.
+    ''' </summary>
+    Private abgr As New ArrayList, abgs As New ArrayList, abgt As String, abgu As String, abgv As String
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' The table passed here must already have CUST, ITEMCODE, ITEMGROUP and WAMT columns, because
+    ''' F지점현재고산출 reads them and ADD지점검색컬럼 extends it.
+    ''' </summary>
+    Public Sub New(ByVal dt지점재고 As DataTable)
+        abgc = dt지점재고
+    End Sub
+
+
+    ''' <summary>
+    ''' A configured item count outside 10..2000 falls back to 100 when XDB is "DOWN" and to 500
+    ''' otherwise. Example: config 5, not DOWN, and 600 items gives a limit of 500, so the result is
+    ''' False.
+    ''' </summary>
+    Public Shared Function is재고조건처리(ByVal p품목수 As Integer) As Boolean
+        Dim icnt As Integer = Util.cfg숫자("재지점조건", "품목수", ""), limitCnt As Integer
+        If XDB = "DOWN" Then
+            limitCnt = util.IntIF(icnt < 10 Or icnt > 2000, 100, icnt)
+        Else
+            limitCnt = util.IntIF(icnt < 10 Or icnt > 2000, 500, icnt)
+        End If
+        If p품목수 > limitCnt Then
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Runs only when the branch column exists (abgf) and there are item rows. abgo/abgp/abgq are
+    ''' rebuilt only when at least one branch is found.
+    ''' </summary>
+    Private Sub abgw()
+        If Not abgf Or CInt(abgh.Rows.Count) = 0 Then Exit Sub
+        Dim i As Integer, ido As Integer, icnt As Integer
+        Dim scfgread As String, ic As Integer
+        Dim oda As System.Data.OleDb.OleDbDataAdapter
+        Dim dtd As DataTable
+        Dim oConn As System.Data.OleDb.OleDbConnection
+
+        ' When there are too many items the ITEMCODE IN list is dropped, so the queries cover all
+        ' items instead of carrying a very long list.
+        If CInt(abgh.Rows.Count) = 0 OrElse Not is재고조건처리(CInt(abgh.Rows.Count)) Then
+            abgt = ""
+        Else
+            abgt = " AND ITEMCODE IN ("
+            For i = 0 To CInt(abgh.Rows.Count) - 1
+                abgt += abgh.Rows.Item(i).Item("ITEMCODE") & ","
+            Next
+            ' Drops the trailing comma: " AND ITEMCODE IN (3,8," becomes " AND ITEMCODE IN (3,8)
+            ' ".
+            abgt = Util.drLEFT(abgt, abgt.Length - 1) & ") "
+        End If
+
+        ' The config value starts with a three-character count, followed by three-character slot
+        ' numbers. Example: "002005012" gives ic=2, and slots are read at positions 4 and 7,
+        ' giving 5 and 12.
+        scfgread = Util.cfgRead("거래처재고", "", "")
+        ic = Val(Util.SUBS(scfgread, 1, 3))
+
+
+        abgr = New ArrayList
+        abgl = "" : abgu = "" : abgv = ""
+
+        For i = 1 To ic
+            ido = Val(Util.SUBS(scfgread, (4 + (3 * i) - 3), 3))
+            ' Slots outside 1..300, or whose OUTARR value is not positive, are skipped. Repeated
+            ' slots are not filtered, so a branch can appear twice in abgr.
+            If ido >= 1 And ido <= 300 Then
+                If OUTARR(ido) > 0 Then
+                    abgn(ido) = True
+                    abgl += CStr(OUTARR(ido)) & ","
+                    abgu += CStr(OUTARR(ido)) & ","
+                    abgv += CStr(OUTARR(ido)) & ","
+                    abgr.Add(OUTARR(ido))
+                End If
+            End If
+        Next
+        ' With no branch found, abgf is cleared and nothing is loaded.
+        If abgr.Count > 0 Then
+            abgl = Util.drLEFT(abgl, abgl.Length - 1) : abgu = Util.drLEFT(abgu, abgu.Length - 1) : abgv = Util.drLEFT(abgv, abgv.Length - 1)
+
+            oConn = New System.Data.OleDb.OleDbConnection(ConnStr) : oConn.Open()
+
+            abgm = "SELECT ITEMCODE, CUST, PICEA, PICE_B, PICE_E FROM cust_item WHERE CUST IN (" + abgl + ")"
+            oda = New System.Data.OleDb.OleDbDataAdapter(abgm, oConn)
+            dtd = New DataTable() : oda.Fill(dtd)
+            dtd.DefaultView.Sort = "CUST,ITEMCODE"
+
+            ' Each caption is a run of fixed-width pieces, one per branch in abgr order, so each
+            ' piece sits over the same-width cell segment built by the value functions. A blank
+            ' PICEA falls back to PICE_B, and the box-converted piece is 5 wider.
+            abgo = "" : abgp = "" : abgq = ""
+            For i = 0 To CInt(abgr.Count - 1)
+                ic = dtd.DefaultView.Find(abgr.Item(i))
+                With dtd.DefaultView.Item(ic)
+                    If ic > -1 Then
+                        If Util.NullToStr(.Item("PICEA")).Trim.Length > 0 Then
+                            abgo += Util.prtRSPACE(.Item("PICEA"), xxPICEA.Length)
+                            abgp += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
+                            abgq += Util.prtRSPACE(.Item("PICE_E"), 5 + xxPICEA.Length)
+                        Else
+                            abgo += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
+                            abgp += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
+                            abgq += Util.prtRSPACE(.Item("PICE_E"), 5 + xxPICEA.Length)
+                        End If
+                    End If
+                End With
+            Next i
+            ' The order matters: abgx replaces abgc with stock rows and its search key, and only
+            ' then does abgz add transactions onto it. The box type 2 pass repeats this into abgd
+            ' only when the box column exists.
+            Me.abgx(oConn, False, 1)
+            Me.abgz(oConn)
+            If abge Then Me.abgx(oConn, False, 2) : Me.abgz(oConn, 2)
+            oConn.Close()
+        Else
+            abgf = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The result also sets abgf, which abgw needs to be true before it does any work.
+    ''' </summary>
+    Public Function Fis지점재고항목() As Boolean
+        Dim icol As Integer
+        icol = HSCAN(abgj, "월초정미")
+        If icol > -1 Then
+            abgf = True : abgj.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
+        Else
+            abgf = False
+        End If
+        Return abgf
+    End Function
+    Public Function Fis지점박스재고항목() As Boolean
+        Dim icol As Integer
+        icol = HSCAN(abgj, "박스이월재고")
+        If icol > -1 Then
+            abge = True : abgj.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
+        Else
+            abge = False
+        End If
+        Return abge
+    End Function
+
+    Public Function Fis지점박스환산항목() As Boolean
+        Dim icol As Integer
+        icol = HSCAN(abgj, "지점별박스환산재고")
+        If icol > -1 Then
+            abgg = True : abgj.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
+        Else
+            abgg = False
+        End If
+        Return abgg
+    End Function
+
+
+    ''' <summary>
+    ''' The caption is replaced only when abgw built one. The word-wrapping cell type lets the
+    ''' stacked per-branch pieces show as one block.
+    ''' </summary>
+    Public Sub F지점재고헤더변경()
+        Dim f10 As Font, cst As FarPoint.Win.Spread.CellType.TextCellType
+        If abgo <> "" Then
+            f10 = New Font("돋음체", 9, FontStyle.Regular)
+            cst = New FarPoint.Win.Spread.CellType.TextCellType() : cst.WordWrap = True
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("월초정미", True, True)).Font = f10
+            abgj.Columns(abgk.pos("지점", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            abgj.Columns(abgk.pos("월초정미", True, True)).Font = f10
+            abgj.Columns(abgk.pos("월초정미", True, True)).CellType = cst
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("월초정미", True, True)).Text = abgo
+        End If
+    End Sub
+
+    Public Sub F지점박스재고헤더변경()
+        Dim f10 As Font, cst As FarPoint.Win.Spread.CellType.TextCellType
+        If abgp <> "" Then
+            f10 = New Font("돋음체", 9, FontStyle.Regular)
+            cst = New FarPoint.Win.Spread.CellType.TextCellType() : cst.WordWrap = True
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스_이월재고", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("박스이월재고", True, True)).Font = f10
+            abgj.Columns(abgk.pos("지점_박스_이월재고", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            abgj.Columns(abgk.pos("박스이월재고", True, True)).Font = f10
+            abgj.Columns(abgk.pos("박스이월재고", True, True)).CellType = cst
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("박스이월재고", True, True)).Text = abgp
+        End If
+    End Sub
+
+    Public Sub F지점박스환산헤더변경()
+        Dim f10 As Font, cst As FarPoint.Win.Spread.CellType.TextCellType
+        If abgq <> "" Then
+            f10 = New Font("돋음체", 9, FontStyle.Regular)
+            cst = New FarPoint.Win.Spread.CellType.TextCellType() : cst.WordWrap = True
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스환산", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스환산", True, True)).Font = f10
+            abgj.Columns(abgk.pos("지점_박스환산", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            abgj.Columns(abgk.pos("지점_박스환산", True, True)).Font = f10
+            abgj.Columns(abgk.pos("지점_박스환산", True, True)).CellType = cst
+            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스환산", True, True)).Text = abgq
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Concatenates one fixed-width segment per branch in abgr order. Items with ITEMGROUP 99 get
+    ''' zero segments. Example: two branches, the first with WAMT 12 and the second with no row,
+    ''' give "12" padded followed by a padded zero segment.
+    ''' </summary>
+    Public Function F지점재고값(ByVal itemcode As Integer, Optional ByVal is박스환산 As Boolean = False) As String
+        Dim strR As String = "", strrr As String
+        Dim i As Integer, idx As Integer, idx2 As Integer
+
+        For i = 0 To CInt(abgr.Count - 1)
+            idx = abgi.Find(itemcode)
+            If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
+                If is박스환산 Then
+                    strrr = Util.RSPACE(Ea2Box(0, 0, False, 0, 0, False), 5 + xxPICEA.Length)
+                Else
+                    strrr = Util.TRA(0, xxPICEA, "", -1, -1)
+                End If
+                GoTo zzSkipAll
+            End If
+            ' abgc's default view is sorted on CUST_ITEMCODE by ADD지점검색컬럼, so the key must come
+            ' from the same ItemUT function for Find to match.
+            idx2 = abgc.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, abgr.Item(i)))
+            If idx2 > -1 Then
+                With abgc.DefaultView.Item(idx2)
+                    If is박스환산 Then
+                        ' The box form converts the quantity with the item's BRATE through Ea2Box
+                        ' and pads it 5 wider than the plain form, matching abgq's piece width.
+                        strrr = Util.RSPACE(Ea2Box(abgi.Item(idx).Item("BRATE"), Util.NullToNum(.Item("WAMT")), False, 0, 0, False), 5 + xxPICEA.Length)
+                    Else
+                        strrr = Util.TRA(Util.NullToNum(.Item("WAMT")), xxPICEA, "", -1, -1)
+                    End If
+                End With
+            Else
+                If is박스환산 Then
+                    strrr = Util.RSPACE(Ea2Box(0, 0, False, 0, 0, False), 5 + xxPICEA.Length)
+                Else
+                    strrr = Util.TRA(0, xxPICEA, "", -1, -1)
+                End If
+            End If
+zzSkipAll:
+            strR += strrr
+        Next i
+        Return strR
+    End Function
+
+    ''' <summary>
+    ''' Works like the plain form of F지점재고값, but reads the box type 2 rows in abgd.
+    ''' </summary>
+    Public Function F지점박스재고값(ByVal itemcode As Integer) As String
+        Dim strR As String = "", strrr As String
+        Dim i As Integer, idx As Integer, idx2 As Integer
+
+        For i = 0 To CInt(abgr.Count - 1)
+            idx = abgi.Find(itemcode)
+            If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
+                strrr = Util.TRA(0, xxPICEA, "", -1, -1)
+                GoTo zzSkipAll
+            End If
+            idx2 = abgd.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, abgr.Item(i)))
+            If idx2 > -1 Then
+                With abgd.DefaultView.Item(idx2)
+                    strrr = Util.TRA(Util.NullToNum(.Item("WAMT")), xxPICEA, "", -1, -1)
+                End With
+            Else
+                strrr = Util.TRA(0, xxPICEA, "", -1, -1)
+            End If
+zzSkipAll:
+            strR += strrr
+        Next i
+        Return strR
+    End Function
+
+    ''' <summary>
+    ''' Returns the plain sum over all branches instead of text. Example: 12, a missing row and 5
+    ''' give 17, and an ITEMGROUP 99 item adds 0 for every branch.
+    ''' </summary>
+    Public Function F지점재고값수치(ByVal itemcode As Integer) As Decimal
+        Dim decX As Decimal, decR As Decimal, i As Integer, idx As Integer
+
+
+        For i = 0 To CInt(abgr.Count - 1)
+            idx = abgi.Find(itemcode)
+            If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
+                decR = 0
+                GoTo zzSkipAll
+            End If
+            idx = abgc.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, abgr.Item(i)))
+            If Not idx > -1 Then
+                decR = 0
+                GoTo zzSkipAll
+            End If
+            With abgc.DefaultView.Item(idx)
+                decR = Util.NullToNum(.Item("WAMT"))
+            End With
+zzSkipAll:
+            decX += decR
+        Next i
+
+        Return decX
+    End Function
+
+    ''' <summary>
+    ''' With pCUST조건 given, the supplied customer list filters both CUST and CUST2 and no group
+    ''' filter is used. Otherwise the branch and group lists are taken from the distinct values in
+    ''' abgc.
+    ''' </summary>
+    Public Function F지점현재고산출(ByVal conn As System.Data.OleDb.OleDbConnection, Optional ByVal pCUST조건 As String = "")
+        If pCUST조건 <> "" Then
+            abgt = "" : abgu = pCUST조건 : abgv = pCUST조건
+            GoTo zzSkip
+        End If
+        Dim i As Integer, str As String, dr As DataRow
+
+        abgr = New ArrayList : abgs = New ArrayList
+
+        For i = 0 To CInt(abgc.Rows.Count - 1)
+            dr = abgc.Rows.Item(i)
+            ' IndexOf keeps each branch and item group once, in first-seen order, and that order
+            ' becomes the segment order in the value functions.
+            If abgr.IndexOf(dr.Item("CUST")) = -1 Then abgr.Add(dr.Item("CUST"))
+            If abgs.IndexOf(dr.Item("ITEMGROUP")) = -1 Then abgs.Add(dr.Item("ITEMGROUP"))
+            dr = Nothing
+        Next
+        abgt = "" : abgu = "" : abgv = ""
+        For i = 0 To CInt(abgr.Count - 1)
+            abgu += abgr.Item(i) & ","
+            abgv += abgr.Item(i) & ","
+        Next
+        If abgs.Count > 0 Then
+            abgt = " AND ITEMGROUP IN ("
+            For i = 0 To abgs.Count - 1
+                abgt += abgs.Item(i) & ","
+            Next i
+            abgt = Util.drLEFT(abgt, abgt.Length - 1) & ")"
+        End If
+        str = Util.drLEFT(abgu, abgu.Length - 1)
+        abgu = str : abgv = str
+zzSkip:
+        ' Adding the search columns to a table that already has them raises a duplicate-column
+        ' error, so each table can pass through here only once.
+        ADD지점검색컬럼(abgc)
+        Me.abgz(conn)
+    End Function
+
+    ''' <summary>
+    ''' ITEMCODE_CUST copies the item code. CUST_ITEMCODE holds the ItemUT key built from item and
+    ''' branch, and the view is sorted on it so every Find here can use that key.
+    ''' </summary>
+    Public Shared Sub ADD지점검색컬럼(ByVal dt지점재고 As DataTable)
+        Dim i As Integer
+        dt지점재고.Columns.Add(New DataColumn("ITEMCODE_CUST", Type.GetType("System.String")))
+        dt지점재고.Columns.Add(New DataColumn("CUST_ITEMCODE", Type.GetType("System.Decimal")))
+        For i = 0 To CInt(dt지점재고.Rows.Count - 1)
+            With dt지점재고.Rows.Item(i)
+                .Item("ITEMCODE_CUST") = .Item("ITEMCODE")
+                .Item("CUST_ITEMCODE") = ItemUT.F지점이월재고검색문자열(.Item("ITEMCODE"), .Item("CUST"))
+            End With
+        Next
+        dt지점재고.DefaultView.Sort = "CUST_ITEMCODE"
+    End Sub
+
+    ''' <summary>
+    ''' a is the open connection, b excludes ITEMGROUP '31', and c picks BOXGB and the target table
+    ''' (1 for abgc, anything else for abgd). If the year named by ddate조건 has no taxcode table, the
+    ''' current clock year is used and ddate조건 is cleared, so abgy also runs without a cutoff.
+    ''' </summary>
+    Private Sub abgx(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Boolean = False, Optional ByVal c As Integer = 1)
+        Dim oda As System.Data.OleDb.OleDbDataAdapter, sql As String, stry As String, xm As String
+        If ddate조건 <> "" Then
+            stry = Util.drLEFT(ddate조건, 2)
+            Dim rtn As Boolean = Util.StrASCAN(x전체테이블, "taxcode" & stry) > -1
+            If rtn = False Then
+                stry = Util.drLEFT(DTOC(x가상시계, False, 0), 2)
+                ddate조건 = ""
+            End If
+        Else
+            stry = Util.drLEFT(DTOC(x가상시계, False, 0), 2)
+        End If
+
+        xm = " WHERE WAMT <> 0"
+        Dim str박스환산 As String
+        str박스환산 = " AND A.BOXGB = " & CStr(c)
+        If b Then
+            xm += " AND ITEMGROUP <> '31'"
+        End If
+
+        ' The Util.STRT call in the SQL below rewrites " AND " in abgt to " AND A.", so the filter
+        ' refers to the aliased subquery's columns.
+        If abgt <> "" Then str박스환산 = " AND A.ITEMCODE > 0" + str박스환산
+
+        If abgu <> "" Then
+            str박스환산 = str박스환산 & " AND A.CUST IN (" & abgu & ") "
+        End If
+
+        sql = "SELECT A.CUST, A.ITEMCODE, A.ITEMGROUP, A.WAMT FROM (SELECT * FROM custstock" & xm & " AND YY = '" & stry & "') A WHERE 1 = 1" & Util.STRT(abgt, " AND ", " AND A.") & " " & str박스환산 & " ORDER BY A.CUST, A.ITEMCODE"
+
+        oda = New System.Data.OleDb.OleDbDataAdapter(sql, a)
+        ' The previous table is discarded, including one passed to the constructor, and the new
+        ' one gets its search key before any transaction is merged.
+        If c = 1 Then
+            abgc = New DataTable : oda.Fill(abgc) : ADD지점검색컬럼(abgc)
+        Else
+            abgd = New DataTable : oda.Fill(abgd) : ADD지점검색컬럼(abgd)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' An empty customer list yields an empty transaction table, so abgz adds nothing.
+    ''' </summary>
+    Private Sub abgy(ByVal a As System.Data.OleDb.OleDbConnection)
+        If abgu = "" Then
+            abgb = New DataTable : Exit Sub
+        End If
+        Dim oda As System.Data.OleDb.OleDbDataAdapter, str As String, stry As String
+        If ddate조건 <> "" Then
+            stry = Util.drLEFT(ddate조건, 2)
+            Dim rtn As Boolean = Util.StrASCAN(x전체테이블, "taxcode" & stry) > -1
+            If rtn = False Then
+                stry = Util.drLEFT(DTOC(x가상시계, False, 0), 2)
+                ddate조건 = ""
+            End If
+        Else
+            stry = Util.drLEFT(DTOC(x가상시계, False, 0), 2)
+        End If
+
+        str = "SELECT EMPNO,CUST,ITEMCODE,NIWAMT,WAMT,CUST2,ITEMGROUP"
+        ' The monthly columns are added to abgc and zeroed before any transaction is merged,
+        ' because abha adds into them.
+        If Me.pis월별재고산출 Then
+            Dim i As Integer, icount As Integer
+            For i = 1 To 12
+                abgc.Columns.Add(New DataColumn("CUST_WAMT" & Util.STRZERO(i, 2)))
+                For icount = 0 To CInt(abgc.Rows.Count - 1)
+                    abgc.Rows.Item(icount).Item("CUST_WAMT" & Util.STRZERO(i, 2)) = 0
+                Next
+            Next
+            str += ",TDATE"
+        End If
+
+
+        Dim Y As Integer
+
+        str = str & " FROM taxcode" & stry & " WHERE (CUST IN (" & abgu & ") OR CUST2 IN (" & abgv & "))"
+
+        If abgt <> "" Then str = str + " " & abgt
+
+        Y = x가상시계.Year
+        If ddate조건 <> "" Then
+            ' Example: ddate조건 "2405" queries taxcode24 with TDATE < '240501'. Quotes are doubled
+            ' so the value cannot break the literal.
+            str = str + " AND TDATE < '" & ddate조건.Replace("'", "''") & "01'" : Y = drVAL(YEAR4(Util.drLEFT(ddate조건, 2)), True)
+        End If
+        Dim sql As String, brtn As Boolean
+        ' When next year's taxcode table exists and monthly mode is off, the query is passed to
+        ' Util.UNION_ALL_전표 with years Y to next year.
+        sql = "taxcode" & cYY(x가상시계.AddYears(1).Year)
+        brtn = Util.StrASCAN(x전체테이블, sql) > -1
+        If Me.pis월별재고산출 = False Then
+            If brtn Then
+                str = Util.STRT(str, "taxcode" & stry, "taxcodeYY")
+                str = Util.UNION_ALL_전표(Y, x가상시계.AddYears(1).Year, str, 1)
+            End If
+        End If
+        oda = New System.Data.OleDb.OleDbDataAdapter(str, a)
+        abgb = New DataTable : oda.Fill(abgb)
+    End Sub
+
+    ''' <summary>
+    ''' The first pass merges NIWAMT and pass 2 merges WAMT. In monthly mode the month is characters
+    ''' 4-5 of TDATE.
+    ''' </summary>
+    Private Sub abgz(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Integer = 1)
+        Dim icust, ifieldname As Integer, idec, idec2 As Decimal
+        Dim i, itemcode, iempno As Integer
+        Dim MM As String = ""
+        abgy(a)
+        For i = 0 To CInt(abgb.Rows.Count - 1)
+            With abgb.Rows.Item(i)
+                If pis월별재고산출 Then
+                    MM = Util.SUBS(.Item("TDATE"), 4, 2)
+                End If
+                iempno = .Item("EMPNO")
+                icust = .Item("CUST")
+                itemcode = .Item("ITEMCODE")
+                idec = .Item("NIWAMT")
+                idec2 = .Item("WAMT")
+                ifieldname = .Item("CUST2")
+                If b = 1 Then
+                    Me.abha(itemcode, iempno, idec, icust, ifieldname, MM, b)
+                Else
+                    Me.abha(itemcode, iempno, idec2, icust, ifieldname, MM, b)
+                End If
+            End With
+        Next i
+    End Sub
+
+    ''' <summary>
+    ''' a is the item, b the transaction code, c the quantity, d the CUST branch, e the CUST2
+    ''' branch, f the month and g the table (1 for abgc). Item 0 is ignored, and only the d and e
+    ''' parts from abhb are posted, each only to a positive branch code.
+    ''' </summary>
+    Private Sub abha(ByVal a As Integer, ByVal b As Integer, ByVal c As Decimal, ByVal d As Integer, ByVal e As Integer, ByVal f As String, Optional ByVal g As Integer = 1)
+        Dim mtr As DataTable
+        If g = 1 Then
+            mtr = abgc
+        Else
+            mtr = abgd
+        End If
+        If a = 0 Then Exit Sub
+        Dim n4 As Decimal = 0, dar As Decimal = 0, ida As Decimal = 0
+        Call abhb(b, c, n4, dar, ida)
+
+        Dim dr As DataRow, idx As Integer
+
+        ' A row added through Rows.Add joins the sorted default view, so a later transaction for
+        ' the same item and branch finds it and accumulates. Example: code 26, quantity 10, CUST
+        ' 5, CUST2 7 gives -10 on branch 5 and +10 on branch 7.
+        If Not dar = 0 And d > 0 Then
+            idx = mtr.DefaultView.Find(ItemUT.F지점이월재고검색문자열(a, d))
+
+            If idx = -1 Then
+                dr = mtr.NewRow
+                dr.Item("CUST") = d
+                dr.Item("ITEMCODE") = a
+                ' New rows get ITEMGROUP 0, so the value functions' group-99 check never matches
+                ' them.
+                dr.Item("ITEMGROUP") = 0
+                dr.Item("WAMT") = dar
+                dr.Item("CUST_ITEMCODE") = ItemUT.F지점이월재고검색문자열(a, d)
+                mtr.Rows.Add(dr)
+                If Me.pis월별재고산출 Then
+                    dr("CUST_WAMT" & f) = dar
+                End If
+            Else
+                With mtr.DefaultView.Item(idx)
+                    .Item("WAMT") = Util.NullToNum(.Item("WAMT")) + dar
+                    If Me.pis월별재고산출 Then
+                        Dim dece As Decimal
+                        dece = Util.NullToNum(.Item("CUST_WAMT" & f))
+                        .Item("CUST_WAMT" & f) = dece + dar
+                    End If
+                End With
+            End If
+        End If
+        If Not ida = 0 And e > 0 Then
+            idx = mtr.DefaultView.Find(ItemUT.F지점이월재고검색문자열(a, e))
+            If idx = -1 Then
+                dr = mtr.NewRow
+                dr.Item("CUST") = e
+                dr.Item("ITEMCODE") = a
+                dr.Item("ITEMGROUP") = 0
+                dr.Item("WAMT") = ida
+                dr.Item("CUST_ITEMCODE") = ItemUT.F지점이월재고검색문자열(a, e)
+                mtr.Rows.Add(dr)
+                If Me.pis월별재고산출 Then
+                    dr("CUST_WAMT" & f) = ida
+                End If
+            Else
+                With mtr.DefaultView.Item(idx)
+                    .Item("WAMT") = Util.NullToNum(.Item("WAMT")) + ida
+                    If Me.pis월별재고산출 Then
+                        Dim dece As Decimal
+                        dece = Util.NullToNum(.Item("CUST_WAMT" & f))
+                        .Item("CUST_WAMT" & f) = dece + ida
+                    End If
+                End With
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Splits quantity b for code a into three signed parts: c, d for the CUST branch and e for the
+    ''' CUST2 branch. Codes not listed leave all three at zero, as do codes 1 and 3 with a negative
+    ''' quantity when svBANIB is 1. Example: code 17 with b=4 gives c=-4 and d=4.
+    ''' </summary>
+    Private Sub abhb(ByVal a As Integer, ByVal b As Decimal, ByRef c As Decimal, ByRef d As Decimal, ByRef e As Decimal)
+        If a = 1 Or a = 3 Then
+            If b < 0 And svBANIB = 1 Then Exit Sub
+            c = -b
+        ElseIf a = 99 Then
+            c = -b
+        ElseIf a = 2 Or a = 4 Or a = 10 Or a = 15 Or a = 16 Then
+            c = b
+        ElseIf a = 17 Then
+            c = -b : d = b
+        ElseIf a = 18 Then
+            c = b : d = -b
+        ElseIf a = 20 Then
+            e = b
+        ElseIf a = 19 Or a = 22 Or a = 98 Then
+            d = -b
+        ElseIf a = 23 Or a = 27 Then
+            d = b
+        ElseIf a = 26 Then
+            d = -b : e = b
+        End If
+    End Sub
+End Class

@@ -1,0 +1,5 @@
+Option Strict Off
+Option Explicit On
+Partial Public Class DeskTop
+    Inherits System.Windows.Forms.Form
+End Class

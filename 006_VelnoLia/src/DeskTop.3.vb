@@ -1,0 +1,4 @@
+Partial Public Class DeskTop
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class Desk통화관리창
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tb로그박스 As System.Windows.Forms.TextBox
+    Friend WithEvents tb전화번호 As System.Windows.Forms.TextBox
+    Friend WithEvents bt전화걸기 As System.Windows.Forms.Button
+    Friend WithEvents bt전화받기 As System.Windows.Forms.Button
+    Friend WithEvents bt전화끊기Hangup As System.Windows.Forms.Button
+    Friend WithEvents Hold As System.Windows.Forms.Button
+    Friend WithEvents Unhold As System.Windows.Forms.Button
+    Friend WithEvents bt당겨받기Pickup As System.Windows.Forms.Button
+    Friend WithEvents StartRecord As System.Windows.Forms.Button
+    Friend WithEvents StopRecord As System.Windows.Forms.Button
+    Friend WithEvents AxLGUBaseOpenApi1 As AxLGUBASEOPENAPILib.AxLGUBaseOpenApi
+    Friend WithEvents tb수신전화번호 As System.Windows.Forms.TextBox
+    Friend WithEvents bt거래처검색 As System.Windows.Forms.Button
+    Friend WithEvents lb수신시각 As System.Windows.Forms.Label
+    Friend WithEvents ck자동 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt상태 As System.Windows.Forms.Button
+    Friend WithEvents bt200 As System.Windows.Forms.Button
+    Friend WithEvents bt209 As System.Windows.Forms.Button
+    Friend WithEvents bt208 As System.Windows.Forms.Button
+    Friend WithEvents bt207 As System.Windows.Forms.Button
+    Friend WithEvents bt206 As System.Windows.Forms.Button
+    Friend WithEvents bt205 As System.Windows.Forms.Button
+    Friend WithEvents bt204 As System.Windows.Forms.Button
+    Friend WithEvents bt203 As System.Windows.Forms.Button
+    Friend WithEvents bt202 As System.Windows.Forms.Button
+    Friend WithEvents bt201 As System.Windows.Forms.Button
+    Friend WithEvents bt230 As System.Windows.Forms.Button
+    Friend WithEvents bt231 As System.Windows.Forms.Button
+    Friend WithEvents bt232 As System.Windows.Forms.Button
+    Friend WithEvents bt211 As System.Windows.Forms.Button
+    Friend WithEvents bt233 As System.Windows.Forms.Button
+    Friend WithEvents bt210 As System.Windows.Forms.Button
+    Friend WithEvents tm2sec상태읽기 As System.Windows.Forms.Timer
+    Friend WithEvents bt영업부 As System.Windows.Forms.Button
+    Friend WithEvents bt고객지원부 As System.Windows.Forms.Button
+    Friend WithEvents tmBlink고객 As System.Windows.Forms.Timer
+    Friend WithEvents tmBlink영업 As System.Windows.Forms.Timer
+    Friend WithEvents bt과거검색이력 As System.Windows.Forms.Button
+    Friend WithEvents ct최근검색처 As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctm최근검색1 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색2 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색3 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색4 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색5 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색6 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색7 As System.Windows.Forms.MenuItem
+End Class

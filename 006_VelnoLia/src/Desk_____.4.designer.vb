@@ -1,0 +1,54 @@
+Partial Public Class Desk통화관리창
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctm최근검색8 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색9 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색10 As System.Windows.Forms.MenuItem
+    Friend WithEvents tm1sec통화시간표시 As System.Windows.Forms.Timer
+    Friend WithEvents ct버튼부메뉴 As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctm전화걸기 As System.Windows.Forms.MenuItem
+    Friend WithEvents tb문자보내기 As System.Windows.Forms.TextBox
+    Friend WithEvents bt문자보내기 As System.Windows.Forms.Button
+    Friend WithEvents bt즉시이관 As System.Windows.Forms.Button
+    Friend WithEvents bt통화후이관 As System.Windows.Forms.Button
+    Friend WithEvents ctm메뉴 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm통화이력조회도메인수신 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm통화이력조회개인수신 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm녹취리스트 As System.Windows.Forms.MenuItem
+    Friend WithEvents dt1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm통화시간시분만표시 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm통화이력조회개인발신 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm통화이력조회개인건수 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm통화이력조회도메인발신 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm통화이력조회도메인건수 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm로그인접속 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm로그아웃끊기 As System.Windows.Forms.MenuItem
+    Friend WithEvents bt회의실연결 As System.Windows.Forms.Button
+    Friend WithEvents tm통화제한시간Start As System.Windows.Forms.Timer
+    Friend WithEvents tm통화제한시간int As System.Windows.Forms.Timer
+    Friend WithEvents ctm전화받을때검색 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm동작환경 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm메신저전담직원지정 As System.Windows.Forms.MenuItem
+    Friend WithEvents bt213 As System.Windows.Forms.Button
+    Friend WithEvents bt212 As System.Windows.Forms.Button
+    Friend WithEvents lb통화중 As System.Windows.Forms.Label
+    Friend WithEvents bt기타메뉴 As System.Windows.Forms.Button
+    Friend WithEvents ct기타메뉴 As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctm통화이력조회 As System.Windows.Forms.MenuItem
+    Friend WithEvents StatusBar1 As System.Windows.Forms.StatusBar
+    Friend WithEvents sbp통계 As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents sbp시계 As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents ctm창고정 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm프로그램실행시자동실행 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm직원게시판 As System.Windows.Forms.MenuItem
+    Friend WithEvents bt238 As System.Windows.Forms.Button
+    Friend WithEvents bt237 As System.Windows.Forms.Button
+    Friend WithEvents bt236 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents tm통화상태제공 As System.Windows.Forms.Timer
+End Class

@@ -1,0 +1,9 @@
+Partial Public Class GURMAN
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+#End Region
+
+
+End Class

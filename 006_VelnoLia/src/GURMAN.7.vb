@@ -1,0 +1,452 @@
+Option Strict Off
+Option Explicit On
+
+Imports FarPoint.Win.Spread.CellType
+Imports dbopen.basic
+Imports Protection
+
+Partial Public Class GURMAN
+	Inherits System.Windows.Forms.Form
+	
+    ''' <summary>
+    ''' Builds the ledger on sp from the rows of uzn in one forward pass, keeping running totals in
+    ''' form-level fields that must already hold their starting values. urd is the balance written
+    ''' on each row. urp, uwc and uwa add up amounts on the side that raises urd, and urq, uwd and
+    ''' uwb add up the side that lowers it. uwa and uwb are cleared at each group break, while uwc
+    ''' and uwd run to the end. urg is a separate balance that also takes in rows after the period
+    ''' end.
+    ''' </summary>
+    Private Sub vah(ByVal sp As FarPoint.Win.Spread.SheetView)
+        Dim j As Integer
+        ' dCHA1 and dCHA2 hold the two amounts (uqd and uqe) of the line being written; for
+        ' grouped rows they are sums over the group, and their total is what most posting branches
+        ' use.
+        Dim dCHA1 As Decimal
+        Dim dCHA2 As Decimal
+        Dim irow As Integer
+        Dim iPHS As Integer
+        Dim iPRM As Integer
+        ' JAKUM1, JAKUM2, iPHS, iPRM and pCust hold the key of a group's first row (upr, upy, upv,
+        ' upw, upx); a following row joins the group only if all five match.
+        Dim JAKUM1 As String
+        Dim JAKUM2 As Integer
+        Dim pCust As Integer
+        Dim iCNT As Integer
+        ' J2 keeps the index of the last row already folded into a group, so the scan can step
+        ' back to it when the next row does not belong.
+        Dim J2 As Integer
+
+        ' Nothing is written, and the sheet is not even cleared, unless StringTable.Check(9232)
+        ' returns true.
+        If StringTable.Check(9232) Then
+            'SHEET
+            sp.RowCount = 0
+            ' With no rows at all, the sheet gets only the carryover line. uqw(1) plus uro gives
+            ' the opening balance; a positive total is seeded into urj and urp, otherwise its
+            ' negation goes into urk and urq. Example: uqw(1)=100 and uro=-300 give urd=-200, so
+            ' urk=urq=200.
+            If uzn.Rows.Count = 0 Then
+                '이월이 있을때 이월잔액보관-------------------------------------
+                sp.RowCount += 1
+                irow = sp.RowCount - 1
+                sp.Cells(irow, uzp.pos(StringTable.Read(1729784), True)).Text = uos
+                sp.Cells(irow, uzp.pos(StringTable.Read(1729792), True)).Text = StringTable.Read(1729800)
+
+                '전-전기잔액 : uqw(1)
+                urh = uqw(1)            'urf=전기이월잔액= 위치잔액+할인잔액, urg=총잔액
+
+                If (urh + uro) > 0 Then
+                    urd = urh + uro
+                    urj = urd
+                    urp = urd
+                Else
+                    urd = urh + uro
+                    urk = urd * -1
+                    urq = urd * -1
+                End If
+                ' urg starts from the same opening balance, so later postings, including those
+                ' after the period, build on it.
+                urg = urd
+                sp.Cells(irow, uzp.pos(StringTable.Read(1729812), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1729820))
+            End If
+
+            ' j starts at 0 and normally advances by one at the bottom; the grouping loop can move
+            ' it further, leaving it on the last row it consumed.
+            Do While j <= uzn.Rows.Count - 1
+                '전기이월없을때
+                If sp.RowCount = 0 Then
+                    If uqq = StringTable.Read(1729826) Then
+                        ' uqu holds the util.drLEFT(…, 5) prefix of the starting key; a different
+                        ' prefix on a later in-range upr triggers the subtotal rows.
+                        uqu = util.drLEFT(uos, 5)
+
+                        sp.RowCount += 1
+                        irow = sp.RowCount - 1
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1729836), True)).Text = uos
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1729844), True)).Text = StringTable.Read(1729852)
+
+                        urh = uqw(1)
+                        If (urh + uro) > 0 Then
+                            urd = urh + uro
+                            urj = urd
+                            urp = urd
+
+                        Else
+                            urd = urh + uro
+                            urk = urd * -1
+                            urq = urd * -1
+
+                        End If
+                        urg = urd
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1729864), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1729872))
+                        uqq = StringTable.Read(1729878)
+                    End If
+                    ' uqt is reset here so the date cell of the next written row is compared
+                    ' against this value rather than an older date.
+                    uqt = StringTable.Read(1729888)
+
+                End If
+                '-------------------------------------------------------------------------
+                F레코드읽기(j)
+                ' Emits two subtotal rows when an in-range row starts a new prefix. The first
+                ' shows uwa and uwb accumulated since the previous break; the second shows the
+                ' running uwc, uwd and urd. Only uwa and uwb are cleared, and the break is written
+                ' before the new row's own amounts are posted.
+                If uqu <> util.drLEFT(upr, 5) And util.YEAR4(upr) >= util.YEAR4(uos) And util.YEAR4(upr) <= util.YEAR4(uot) Then
+                    sp.RowCount += 1
+                    irow = sp.RowCount - 1
+
+                    sp.Cells(irow, 0, irow, sp.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Drawing.Color.Black, 1, False, True, False, False)
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729894), True)).Text = StringTable.Read(1729902)
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729914), True)).Text = util.TRG(uwa, config.xxPICGUM, StringTable.Read(1729922))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729928), True)).Text = util.TRG(uwb, config.xxPICGUM, StringTable.Read(1729936))
+                    sp.RowCount += 1
+                    irow = sp.RowCount - 1
+
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729942), True)).Text = StringTable.Read(1729950)
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729962), True)).Text = util.TRG(uwc, config.xxPICGUM, StringTable.Read(1729970))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729976), True)).Text = util.TRG(uwd, config.xxPICGUM, StringTable.Read(1729984))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729990), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1729998))
+
+                    uqu = util.drLEFT(upr, 5)
+                    uwa = 0
+                    uwb = 0
+                End If
+                ' Rows past the end bound are never displayed, but their amounts still go into
+                ' urg, so urg ends as a balance reaching beyond the period while urd stops at its
+                ' end.
+                If util.YEAR4(upr) > util.YEAR4(uot) Then
+                    ' Nothing is posted to urg when both upw and upx equal mCust; when only upw
+                    ' matches, DAECHAF is used with upx, otherwise DAECHAF2. The same three-way
+                    ' choice recurs in several branches.
+                    If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
+                    Else
+                        If mCust = upw Then
+                            urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                        Else
+                            urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                        End If
+                    End If
+                End If
+                ' Only rows whose year-bound value lies between those of uos and uot are posted
+                ' and displayed.
+                If util.YEAR4(upr) >= util.YEAR4(uos) And util.YEAR4(upr) <= util.YEAR4(uot) Then
+                    ' uwg and uwh are taken from whichever side of the row is not mCust; uwh is
+                    ' trimmed into the description text.
+                    If mCust = upw Then
+                        uwg = upx
+                        uwh = upf
+                    Else
+                        uwg = upw
+                        uwh = upe
+                    End If
+
+                    If upv = 11 Or upv = 12 Then                   '11:출고 12:입고
+                        ' The description gets a formatted uqe prefix only when uqe is positive,
+                        ' then uwh and ups joined by fixed strings.
+                        uqg = util.StrIF(uqe > 0, util.TRA(uqe, StringTable.Read(1730004), StringTable.Read(1730030), -1, -1), "") + _
+                        StringTable.Read(1730036) + util.TRIM(uwh) + _
+                        StringTable.Read(1730042) + ups
+                        If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
+                        Else
+                            If mCust = upw Then
+                                urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                            Else
+                                urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                            End If
+                        End If
+                        dCHA1 = uqd
+                        dCHA2 = uqe
+                    ElseIf upv = 29 Or upv = 30 Then               '수입, 수입환원
+                        uqg = util.StrIF(uqe > 0, util.TRA(uqe, StringTable.Read(1730048), StringTable.Read(1730074), -1, -1), "") + _
+                        StringTable.Read(1730080) + util.TRIM(uwh) + _
+                        StringTable.Read(1730086) + ups
+                        ' Types 29 and 30 always post to urg through DAECHAF, whichever side mCust
+                        ' is on.
+                        urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                        dCHA1 = uqd
+                        dCHA2 = uqe
+                    ElseIf upv = 5 Or upv = 6 Or upv = 9 Then
+                        uqg = ups
+                        urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                        dCHA1 = uqd
+                        dCHA2 = uqe
+                    ElseIf upv = 7 Or upv = 8 Then
+                        uqg = MainUt.BISTR(uqa, 5, 0, "") + StringTable.Read(1730092) + ups
+                        urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                        dCHA1 = uqd
+                        dCHA2 = uqe
+                    ElseIf upv = 28 Or upv = 31 Then               '외상매출,외상매출 반품
+                        uqg = StringTable.Read(1730098) + util.TRIM(uwh) + StringTable.Read(1730104) + ups
+                        If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
+                        Else
+                            If mCust = upw Then
+                                urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                            Else
+                                urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                            End If
+                        End If
+                        dCHA1 = uqd
+                        dCHA2 = uqe
+                    Else
+                        ' Any other type is grouped: consecutive rows with equal upr, upy, upv,
+                        ' upw and upx become one sheet row whose dCHA1 and dCHA2 are the sums of
+                        ' their uqd and uqe, while each row still posts to urg separately.
+                        JAKUM1 = upr
+                        JAKUM2 = upy
+                        iPHS = upv
+                        iPRM = upw
+                        pCust = upx
+
+                        iCNT = 0
+                        dCHA1 = 0
+                        dCHA2 = 0
+                        ' Example: rows 4 to 6 match and row 7 differs. Passes at j=4, 5 and 6
+                        ' count iCNT to 3; reading row 7 fails the key test, j returns to J2=6,
+                        ' and the outer loop's increment resumes at row 7.
+                        Do While j <= uzn.Rows.Count - 1 And upr = JAKUM1 '{==========================================================
+                            J2 = j
+                            iCNT += 1
+                            If iCNT = 1 Then
+                                ' The description comes from the first row only: uou, then the
+                                ' formatted uqc and uqa.
+                                uqg = util.TRIM(uou) + StringTable.Read(1730110) + util.TRA(uqc, config.xxPICPR, StringTable.Read(1730118), -1, -1).Trim() + StringTable.Read(1730124) + util.TRA(uqa, config.xxPICEA, StringTable.Read(1730130), -1, -1).Trim()
+                            End If
+                            If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
+                            Else
+                                If mCust = upw Then
+                                    urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                                Else
+                                    urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                                End If
+                            End If
+                            dCHA1 += uqd
+                            dCHA2 += uqe
+
+                            j += 1
+
+                            ' Ends the group at the end of the table, or when the next row's raw
+                            ' column value is beyond uot's year bound, without reading that row.
+                            If j > uzn.Rows.Count - 1 OrElse uzn.Rows(j)(StringTable.Read(1730136)) > util.YEAR4(uot) Then
+                                j = J2
+                                Exit Do
+                            End If
+                            ' Loads the candidate row; from here on the fields describe row j, not
+                            ' the group's first row.
+                            F레코드읽기(j)
+
+                            If upr > util.YEAR4(uot) Then
+                                j = J2
+                                Exit Do
+                            End If
+
+                            If upr = JAKUM1 Then
+                                If iPHS = upv AndAlso JAKUM2 = upy AndAlso iPRM = upw AndAlso pCust = upx Then
+                                    ' no nothing
+                                Else
+                                    j = J2
+                                    Exit Do
+                                End If
+                            Else
+                                j = J2
+                                Exit Do
+                            End If
+                        Loop
+                        ' Reloads the group's last row, since the failed look-ahead left the
+                        ' fields on the next row; the posting branches test upv and the sides of
+                        ' this row.
+                        F레코드읽기(j)
+
+                        ' The suffix marks lines that merged more than one row.
+                        If iCNT > 1 Then
+                            uqg = uqg + StringTable.Read(1730150)
+                        End If
+
+                    End If
+                    sp.RowCount += 1
+                    irow = sp.RowCount - 1
+
+                    ' Every in-range row gets a line, even when its type matches no posting
+                    ' branch; such a line shows no amounts and leaves the balance unchanged.
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1730156), True)).Text = MainUt.KSTR2(upv, 0)
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1730164), True)).Text = uqg
+
+                    ' The date is shown only when it differs from the last date displayed, so
+                    ' further rows with the same upr leave it blank.
+                    If uqt <> upr Then
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730172), True)).Text = upr
+                        uqt = upr
+                    End If
+
+                    ' The branches are tried in order and the first match wins, so a type listed
+                    ' in two conditions is handled by the earlier one. Here the amount goes to
+                    ' both sides, leaving urd unchanged.
+                    If upv = 1 Or upv = 2 Or upv = 7 Or upv = 27 Or ((upv = 22 Or upv = 23) And mCust = upw) Then
+                        urp = urp + (dCHA1 + dCHA2)
+                        urq = urq + (dCHA1 + dCHA2)
+                        uwc = uwc + (dCHA1 + dCHA2)
+                        uwd = uwd + (dCHA1 + dCHA2)
+                        uwa = uwa + (dCHA1 + dCHA2)
+                        uwb = uwb + (dCHA1 + dCHA2)
+
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730180), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730188))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730194), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730202))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730208), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730216))
+                    ElseIf (upv = 11 Or upv = 12) And mCust = upw And mCust = upx Then
+                        urp = urp + uqd
+                        uwc = uwc + uqd
+                        uwa = uwa + uqd
+                        urq += uqd + uqe                              '할인이 있는 입고
+                        uwd += uqd + uqe
+                        uwb += uqd + uqe
+
+
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730222), True)).Text = util.TRG(uqd, config.xxPICGUM, StringTable.Read(1730230))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730236), True)).Text = util.TRG(uqd + uqe, config.xxPICGUM, StringTable.Read(1730244))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730250), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730258))
+                    ElseIf (upv = 12 Or upv = 28) And mCust = upw Or upv = 11 And mCust <> upw Or upv = 29 Then
+                        urd += uqd
+                        urp += uqd
+                        uwc += uqd
+                        uwa += uqd
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730264), True)).Text = util.TRG(uqd, config.xxPICGUM, StringTable.Read(1730272))
+
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730278), True)).Text = ""
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730286), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730294))
+                    ElseIf upv = 3 Or upv = 6 Or (upv = 24 And config.cfgFWORK = 31) Or (upv = 22 And mCust <> upw) Or (upv = 31 And mCust <> upw) Then
+                        urd = urd + (dCHA1 + dCHA2)
+                        urp = urp + (dCHA1 + dCHA2)
+
+                        uwc = uwc + (dCHA1 + dCHA2)
+                        uwa = uwa + (dCHA1 + dCHA2)
+
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730300), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730308))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730314), True)).Text = ""
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730322), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730330))
+                    ElseIf upv = 9 Then
+                        urd = urd + (dCHA1 + dCHA2)
+                        If dCHA1 + dCHA2 > 0 Then
+                            urp = urp + (dCHA1 + dCHA2)
+                            uwc = uwc + (dCHA1 + dCHA2)
+                            uwa = uwa + (dCHA1 + dCHA2)
+
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730336), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730344))
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730350), True)).Text = ""
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730358), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730366))
+                        Else
+                            urq += ((dCHA1 + dCHA2) * -1)
+                            uwd += ((dCHA1 + dCHA2) * -1)
+                            uwb += ((dCHA1 + dCHA2) * -1)
+
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730372), True)).Text = ""
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730380), True)).Text = util.TRG((dCHA1 + dCHA2) * -1, config.xxPICGUM, StringTable.Read(1730388))
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730394), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730402))
+                        End If
+                    ElseIf (upv = 11 Or upv = 12) And (mCust = upw And mCust = upx) Then
+                        urp = urp + (dCHA1 + dCHA2)
+                        uwc = uwc + (dCHA1 + dCHA2)
+                        uwa = uwa + (dCHA1 + dCHA2)
+                        urq = urq + (dCHA1 + dCHA2)
+                        uwd = uwd + (dCHA1 + dCHA2)
+                        uwb = uwb + (dCHA1 + dCHA2)
+
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730408), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730416))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730422), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730430))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730436), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730444))
+                    ElseIf upv = 4 _
+                        Or upv = 5 _
+                        Or (upv = 11 And mCust = upw) _
+                        Or ((upv = 12 Or upv = 28) And mCust <> upw) _
+                        Or upv = 8 _
+                        Or upv = 30 _
+                        Or ((upv = 16 Or upv = 20) And config.svHAJO_JAN = 1 And mCust = upw) _
+                        Or (upv = 23 And mCust <> upw) Then
+                        ' In the condition above, types 16 and 20 count only when
+                        ' config.svHAJO_JAN is 1 and mCust is upw. The summed amount lowers urd
+                        ' and is added to the lowering side.
+                        urd = urd - (dCHA1 + dCHA2)
+                        urq = urq + (dCHA1 + dCHA2)
+                        uwd = uwd + (dCHA1 + dCHA2)
+                        uwb = uwb + (dCHA1 + dCHA2)
+
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730450), True)).Text = ""
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730458), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730466))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730472), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730480))
+                    End If
+                End If
+                ' Moves past the row just handled; after a group, j was left on its last row, so
+                ' this lands on the first unconsumed row.
+                j += 1
+            Loop
+
+            ' 총 누계
+            sp.RowCount += 1
+            ' The closing rows use the subtotal layout. The first shows uwa and uwb, which hold
+            ' only the amounts posted since the last break; the second shows the period totals uwc
+            ' and uwd with the final urd.
+            irow = sp.RowCount - 1
+            sp.Cells(irow, 0, irow, sp.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Drawing.Color.Black, 1, False, True, False, False)
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730486), True)).Text = StringTable.Read(1730494)
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730506), True)).Text = util.TRG(uwa, config.xxPICGUM, StringTable.Read(1730514))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730520), True)).Text = util.TRG(uwb, config.xxPICGUM, StringTable.Read(1730528))
+            sp.RowCount += 1
+            irow = sp.RowCount - 1
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730534), True)).Text = StringTable.Read(1730542)
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730554), True)).Text = util.TRG(uwc, config.xxPICGUM, StringTable.Read(1730562))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730568), True)).Text = util.TRG(uwd, config.xxPICGUM, StringTable.Read(1730576))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730582), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730590))
+
+            ' The footer line is added only if at least one option is ticked; its pieces are
+            ' concatenated in a fixed order into a single cell.
+            If ck현재잔액표시.Checked Or ck계좌번호.Checked Or ck거래광고문.Checked Or ck거래처비고2.Checked Then
+                sp.RowCount += 1
+                irow = sp.RowCount - 1
+
+                sp.Cells(irow, 0, irow, sp.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Drawing.Color.Black, 1, False, True, False, False)
+
+                Dim s As String = ""
+                If ck현재잔액표시.Checked Then
+                    ' urg, not urd, is shown here, so the figure includes amounts posted after the
+                    ' period end.
+                    s = s + util.ASPACE(StringTable.Read(1730596), 20) & util.TRG(urg, config.xxPICGUM, StringTable.Read(1730610)) & StringTable.Read(1730616)
+                End If
+                If ck계좌번호.Checked Then
+                    s = s + VatUtil.sv공급자대체(StringTable.Read(1730630), "", "", False, 0) & StringTable.Read(1730652)
+                End If
+                If ck거래광고문.Checked Then
+                    s = s + VatUtil.sv공급자대체(StringTable.Read(1730666), "", "", False, 0) & StringTable.Read(1730690)
+                End If
+                If ck거래처비고2.Checked Then
+                    ' mCust selects which partner's remark is read.
+                    s = s & DBUtil.GuraeRead(StringTable.Read(1730704), mCust, False, False)
+                End If
+                sp.Cells(irow, uzp.pos(StringTable.Read(1730718), True)).Text = s
+                ' ColumnSpan is set to the sheet's full column count so the footer cell spans the
+                ' row from its column onward.
+                sp.Cells(irow, uzp.pos(StringTable.Read(1730726), True)).ColumnSpan = sp.Columns.Count
+            End If
+            '총계 끝
+        End If
+
+    End Sub
+End Class

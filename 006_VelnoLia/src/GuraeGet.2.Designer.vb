@@ -1,0 +1,55 @@
+Partial Public Class GuraeGet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents bt주민번호 As System.Windows.Forms.Button
+    Friend WithEvents bt주소2 As System.Windows.Forms.Button
+    Friend WithEvents bt구분 As System.Windows.Forms.Button
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents bt휴대폰 As System.Windows.Forms.Button
+    Friend WithEvents tb휴대폰 As System.Windows.Forms.TextBox
+    Friend WithEvents bt이메일 As System.Windows.Forms.Button
+    Friend WithEvents tb이메일 As System.Windows.Forms.TextBox
+    Friend WithEvents ck선택사항기억 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck확대 As System.Windows.Forms.CheckBox
+    Friend WithEvents vip휴대폰 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents tb종번 As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents gb직원 As System.Windows.Forms.GroupBox
+    Friend WithEvents rd도로명검색6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rd지번검색 As System.Windows.Forms.RadioButton
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents cb단가등급 As System.Windows.Forms.ComboBox
+    Friend WithEvents bt단가처리법 As System.Windows.Forms.Button
+    Friend WithEvents cb단가처리법 As System.Windows.Forms.ComboBox
+    Friend WithEvents bt관리카드 As System.Windows.Forms.Button
+    Friend WithEvents tb부서 As System.Windows.Forms.TextBox
+    Friend WithEvents ct체인모터 As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctm관리카드 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm담당리스트 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm채권회수계획서 As System.Windows.Forms.MenuItem
+    Friend WithEvents bt부서 As System.Windows.Forms.Button
+    Friend WithEvents ctm거래관리카드팝업 As System.Windows.Forms.MenuItem
+    Friend WithEvents rd도로명검색5 As System.Windows.Forms.RadioButton
+    Friend WithEvents ck사진ON As System.Windows.Forms.CheckBox
+    Friend WithEvents bt사진등록 As System.Windows.Forms.Button
+    Friend WithEvents tb색상지정 As System.Windows.Forms.TextBox
+    Friend WithEvents bt색상지정 As System.Windows.Forms.Button
+    Friend WithEvents ct최근검색처 As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctm최근검색1 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색2 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색3 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색4 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색5 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색6 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색7 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색8 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색9 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색10 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색11 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색12 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색13 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색14 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색15 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근검색16 As System.Windows.Forms.MenuItem
+End Class

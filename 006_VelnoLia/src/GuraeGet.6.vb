@@ -1,0 +1,144 @@
+Partial Public Class GuraeGet
+    Inherits Form
+
+    ''' <summary>
+    ''' tdt is set to True by tgt when one of the listed combo boxes changes its selection while tdu
+    ''' is True, and it is never cleared in this code.
+    ''' </summary>
+    Private tdt As Boolean
+    ''' <summary>
+    ''' tdu gates tgt, so while it is False, selection changes in those combo boxes leave tdt
+    ''' untouched.
+    ''' </summary>
+    Private tdu As Boolean
+    ''' <summary>
+    ''' tep holds the twenty recent-name menu items in display order, where index 0 is ctm최근검색1 and
+    ''' holds the newest name.
+    ''' </summary>
+    Private tep As ArrayList
+
+    ''' <summary>
+    ''' tgp fills tep only when it is empty, so repeated calls never append the items twice, and
+    ''' then reloads all twenty captions from the saved setting.
+    ''' </summary>
+    Private Sub tgp()
+        If tep.Count = 0 Then
+            tep.Add(ctm최근검색1)
+            tep.Add(ctm최근검색2)
+            tep.Add(ctm최근검색3)
+            tep.Add(ctm최근검색4)
+            tep.Add(ctm최근검색5)
+            tep.Add(ctm최근검색6)
+            tep.Add(ctm최근검색7)
+            tep.Add(ctm최근검색8)
+            tep.Add(ctm최근검색9)
+            tep.Add(ctm최근검색10)
+            tep.Add(ctm최근검색11)
+            tep.Add(ctm최근검색12)
+            tep.Add(ctm최근검색13)
+            tep.Add(ctm최근검색14)
+            tep.Add(ctm최근검색15)
+            tep.Add(ctm최근검색16)
+            tep.Add(ctm최근검색17)
+            tep.Add(ctm최근검색18)
+            tep.Add(ctm최근검색19)
+            tep.Add(ctm최근검색20)
+        End If
+        ' The loop below reads items(0) through items(19), the same count of twenty passed here.
+        Dim items() As String = drSPLIT(cfgRead("최근담당사용목록", "", ""), ",", 20, 1000)
+        For i As Integer = 0 To 19
+            tep.Item(i).Text = items(i)
+        Next
+    End Sub
+    ''' <summary>
+    ''' tgq moves a new name to the front, so with the list A,B,C,… entering X gives X,A,B,… and the
+    ''' twentieth entry is dropped.
+    ''' </summary>
+    Private Sub tgq(ByVal name As String)
+        Dim newName As String = name
+        tgp()
+        ' An exact match leaves the order unchanged and skips the save, and empty text matches any
+        ' blank slot.
+        For i As Integer = 0 To tep.Count - 1
+            If tep.Item(i).Text = name Then
+                Exit Sub
+            End If
+        Next
+        ' Copying from the end downward reads each slot before it is overwritten.
+        For i As Integer = 19 To 1 Step -1
+            tep.Item(i).Text = tep.Item(i - 1).Text
+        Next
+        ctm최근검색1.Text = newName
+        Dim list As String = ""
+        ' The saved string ends with a comma, for example "X,A,…,", and tgp reads it back in this
+        ' form.
+        For i As Integer = 0 To 19
+            list = list & tep.Item(i).Text & ","
+        Next
+        cfg("최근담당사용목록", list)
+    End Sub
+
+    ''' <summary>
+    ''' Leave and LostFocus both call tgq, and the second call finds the name already present and
+    ''' returns.
+    ''' </summary>
+    Private Sub tgr(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb담당.Leave
+        tgq(tb담당.Text)
+    End Sub
+    Private Sub tgs(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb담당.LostFocus
+        tgq(tb담당.Text)
+    End Sub
+    Private Sub tgt(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+    cb부가세입력.SelectedIndexChanged, _
+    cb단가처리법.SelectedIndexChanged, _
+    cb단가등급.SelectedIndexChanged, _
+    cb발수주처리.SelectedIndexChanged, _
+    cb선결재.SelectedIndexChanged, _
+    cb디엠.SelectedIndexChanged, cb디엠발송지.SelectedIndexChanged
+        If Not tdu Then Exit Sub
+        tdt = True
+
+    End Sub
+
+    ''' <summary>
+    ''' Selecting index 0 leaves the address as it is.
+    ''' </summary>
+    Private Sub tgu(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb이메일.SelectedIndexChanged
+        If cb이메일.SelectedIndex = 0 Then Exit Sub
+        Dim atPos As Integer = drAT("@", tb이메일.Text, False)
+        If atPos > 0 Then
+            tb이메일.Text = SUBS(tb이메일.Text, 1, atPos - 1) & "@" & cb이메일.Text
+        Else
+            tb이메일.Text = tb이메일.Text & "@" & cb이메일.Text
+        End If
+    End Sub
+
+    Private Sub tgv(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt사업번호.Click
+        Dim nowCo As String = tb사업자번호.Text
+        휴폐업사업자번호조회(nowCo, "", True)
+    End Sub
+
+    ''' <summary>
+    ''' After a Yes, all twenty captions are blanked and the setting is rewritten as twenty commas.
+    ''' </summary>
+    Private Sub tgw(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt최근담당사용내역지우기.Click
+        If MsgBox("최근 담당 사용내역을 모두 지우시겠습니까?", MsgBoxStyle.YesNo, "LormeLia") = MsgBoxResult.Yes Then
+            tgp()
+            For i As Integer = 0 To tep.Count - 1
+                tep.Item(i).Text = ""
+            Next
+            Dim list As String = ""
+            For i As Integer = 0 To 19
+                list = list & tep.Item(i).Text & ","
+            Next
+            cfg("최근담당사용목록", list)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' tgx only moves the focus to tb상호.
+    ''' </summary>
+    Private Sub tgx(ByVal sender As Object, ByVal e As System.EventArgs)
+        tb상호.Focus()
+    End Sub
+End Class

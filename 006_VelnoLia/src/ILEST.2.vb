@@ -1,0 +1,4 @@
+Partial Public Class ILEST
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,457 @@
+Imports FarPoint.Win.Spread
+Partial Public Class ILMAIN
+    Inherits System.Windows.Forms.Form
+
+    Private Sub wra( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm복사쓰기앞.Click
+        ' The two copy handlers differ only in the mode string given to wql: "Copy" here, "Copy2"
+        ' in wrb.
+        wql(wmc, wmd, "Copy", False)
+    End Sub
+    Private Sub wrb( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm복사쓰기뒤.Click
+        wql(wmc, wmd, "Copy2", False)
+    End Sub
+    Private Sub wrc( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm리스트취소.Click
+        ' Cancelling the list and cancelling recent trades (wrt) both make the same woh(True,
+        ' True) call.
+        woh(True, True)
+    End Sub
+    Private Sub wrd( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm전표수정내역조회.Click
+        ' The voucher history opens only when the check for code 10052 returns False.
+        If ILUTIL.gCODE_CHECK_CONT(10052) Then Return
+        Dim n As Integer
+        n = woe(fpS.ActiveRowIndex)
+        Dim mJun As String
+        ' The voucher number is read as text, because only the part after its '-' is used.
+        mJun = fpS.Cells(L2(n), f2.pos("전표번호", True, True)).Text
+        Dim p As Integer
+        ' If drAT gives a positive position p for '-', the text from p + 1 on is converted with
+        ' drVAL and used as the voucher number. For example, with a 1-based position, "12-345"
+        ' gives p = 3 and the text "345". A number without a dash shows a notice instead.
+        p = util.drAT("-", mJun, False)
+        If p > 0 Then
+            Dim d As New Jun_History
+            d.F전표히스토리인쇄(CInt(util.drVAL(util.SUBS(mJun, p + 1, 10000000), True)), "", "")
+        Else
+            util.SIGN("선택한 전표번호는 수정내역 조회가 불가능한 형식입니다.", 2, "전표번호 확인바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wre( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm전표삭제내역조회.Click
+        Dim d As New Jun_History
+        ' The argument -1 stands in for a voucher number. Selection relies entirely on the filter:
+        ' entries whose 수정일자 equals the screen's mDate and whose 수정구분 is not 1.
+        d.F전표히스토리인쇄(-1, "수정일자=" & mDate & " AND 수정구분<>1", "")
+    End Sub
+    Private Sub wrf( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm거래처최근거래.Click
+        ' Each lookup handler first checks its own menu code. This one continues only when the
+        ' check for 10056 returns True.
+        If Not ILUTIL.gCODE_CHECK_CONT(10056) Then Return
+        Dim i As Integer
+        Dim n As Integer
+        n = woe(fpS.ActiveRowIndex)
+        ' The value in the output-customer cell is used as an integer code. Zero or a negative
+        ' value means no customer, and the notice in the Else branch is shown.
+        i = fpS.Cells(L1(n), f.pos("출력거래처코드", True, True)).Value
+        If i > 0 Then
+            ' The wait cursor is set before the history form is built, so it shows while that form
+            ' loads.
+            Cursor.Current = Cursors.WaitCursor
+            Dim d As New GUR_HIS(i, 0)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrg( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm품목최근거래.Click
+        If Not ILUTIL.gCODE_CHECK_CONT(10060) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        ' The item code alone decides whether the item history opens. The customer column is read
+        ' but is not used to open the form.
+        j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        If j > 0 Then
+            Cursor.Current = Cursors.WaitCursor
+            Dim d As New ITEM_HIS(j)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrh( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm거래처품목최근거래.Click
+        If Not ILUTIL.gCODE_CHECK_CONT(10064) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        ' Both the customer code and the item code must be positive. If either is zero, the
+        ' combined lookup is refused with the notice below.
+        If i > 0 And j > 0 Then
+            Cursor.Current = Cursors.WaitCursor
+            ' GUR_HIS gets a nonzero second argument here, while the customer-only history (wrf)
+            ' passes 0.
+            Dim d As New GUR_HIS(i, j)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("특정거래처의 특정품목을 한번에 조회하실 수 없습니다.", 2, "전환 후 확인바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wri( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm거래처원장.Click
+        ' The customer ledger opens only when the check for code 10068 returns False.
+        If ILUTIL.gCODE_CHECK_CONT(10068) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("거래처ID", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        If i > 0 Then
+            Dim d As New GURMAN
+            ' The ledger form receives the customer through its mCust field and is flagged modal
+            ' before ShowDialog.
+            d.mCust = i
+            d.is모달폼 = True
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrj( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm품목원장.Click
+        If Not ILUTIL.gCODE_CHECK_CONT(10072) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        If j > 0 Then
+            Dim d As New ITEMWON
+            ' The item ledger receives its item through the al품목코드기억 list, not a constructor
+            ' argument, and exactly one code is added here.
+            d.al품목코드기억.Add(j)
+            d.is모달폼 = True
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrk( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm거래처조회.Click
+        If Not ILUTIL.gCODE_CHECK_CONT(10076) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("거래처ID", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        If i > 0 Then
+            Dim d As Form
+            ' MainUt.F거래처화면 returns the form to show. The mode string decides whether it views
+            ' ("거래처조회") or edits ("거래처수정") the customer.
+            d = MainUt.F거래처화면("거래처조회", i, 0, 0)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrl( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm품목조회.Click
+        If Not ILUTIL.gCODE_CHECK_CONT(10080) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        If j > 0 Then
+            Dim d As Form
+            ' Item forms come from MainUt.F품목화면 in the same way: "품목조회" views and "품목수정" (wrn)
+            ' edits.
+            d = MainUt.F품목화면("품목조회", j, False)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrm( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm거래처수정.Click
+        If Not ILUTIL.gCODE_CHECK_CONT(10084) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("거래처ID", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        If i > 0 Then
+            Dim d As Form
+            d = MainUt.F거래처화면("거래처수정", i, 0, 0)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrn( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm품목수정.Click
+        If Not ILUTIL.gCODE_CHECK_CONT(10088) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
+        If j > 0 Then
+            Dim d As Form
+            d = MainUt.F품목화면("품목수정", j, False)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wro( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm대체거래처수정.Click
+        If ILUTIL.gCODE_CHECK_CONT(10092) Then Return
+        Dim i As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        ' The substitute-customer handlers take their code from the 대체거래처 column instead of
+        ' 출력거래처코드. Otherwise they mirror the customer handlers.
+        i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
+        If i > 0 Then
+            Dim d As Form
+            d = MainUt.F거래처화면("거래처수정", i, 0, 0)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrp( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm대체거래처조회.Click
+        If ILUTIL.gCODE_CHECK_CONT(10096) Then Return
+        Dim i As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
+        If i > 0 Then
+            Dim d As Form
+            d = MainUt.F거래처화면("거래처조회", i, 0, 0)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrq( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm대체거래처원장.Click
+        ' The substitute-customer ledger continues only when the check for 10100 returns True.
+        If Not ILUTIL.gCODE_CHECK_CONT(10100) Then Return
+        Dim i As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
+        If i > 0 Then
+            Dim d As New GURMAN
+            d.mCust = i
+            d.is모달폼 = True
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrr( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm대체거래처최근거래.Click
+        If ILUTIL.gCODE_CHECK_CONT(10104) Then Return
+        Dim i As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
+        If i > 0 Then
+            Cursor.Current = Cursors.WaitCursor
+            Dim d As New GUR_HIS(i, 0)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrs( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm대체거래처품목최근거래.Click
+        If ILUTIL.gCODE_CHECK_CONT(10108) Then Return
+        Dim i As Integer
+        Dim j As Integer
+        Dim m As Integer
+        m = woe(fpS.ActiveRowIndex)
+        j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
+        i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
+        ' As in wrh, both codes must be positive, but the customer here is the substitute
+        ' customer.
+        If i > 0 And j > 0 Then
+            Cursor.Current = Cursors.WaitCursor
+            Dim d As New GUR_HIS(i, j)
+            d.MinimizeBox = False
+            d.ShowDialog()
+        Else
+            util.SIGN("특정거래처의 특정품목을 한번에 조회하실 수 없습니다.", 2, "전환 후 확인바람", True, False, True)
+        End If
+    End Sub
+    Private Sub wrt( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm최근거래취소.Click
+        woh(True, True)
+    End Sub
+    Private Sub wru( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm작업전환1.Click
+        ' The menu item's caption is the mode key. wrx matches it against "전표일자", "거래처", "전표번호"
+        ' and "거래처전표번호".
+        wrx(ctm작업전환1.Text)
+    End Sub
+    Private Sub wrv( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm작업전환2.Click
+        wrx(ctm작업전환2.Text)
+    End Sub
+    Private Sub wrw( _
+    ByVal a As System.Object, _
+    ByVal b As System.EventArgs) Handles ctm작업전환3.Click
+        wrx(ctm작업전환3.Text)
+    End Sub
+    Private Sub wrx( _
+    ByVal a As String)
+        ' Switches the entry mode to the one named by a, taking its customer and voucher number
+        ' from the selected row. Runs only when the check for code 10112 returns True.
+        If Not ILUTIL.gCODE_CHECK_CONT(10112) Then Return
+        ' A failed same-day check only warns and clears wlk. The switch still goes ahead.
+        If wlk AndAlso Not wnp(util.CTOD(Me.mDate)) Then
+            util.SIGN("당일 자료가 아닙니다", 2, "확인바람", True, False, True)
+            wlk = False
+        End If
+        ' A connection is opened just for woc. If woc returns False, the switch is abandoned.
+        ' Either way, the connection is closed before any cell is read.
+        Dim cn As New OleDb.OleDbConnection(config.ConnStr)
+        cn.Open()
+        If Not woc(cn) Then
+            cn.Close()
+            Return
+        End If
+        cn.Close()
+        ' Customer ID, customer name and voucher number are all read from the selected row up
+        ' front. Each case then uses only the values it needs.
+        Dim 행 As Integer, 거래처 As Integer, 거래처명 As String, 전표번호 As Integer
+        행 = woe(fpS.ActiveRowIndex)
+        With fpS
+            거래처 = .Cells(L1(행), f.pos("거래처ID", True, True)).Value
+            거래처명 = .Cells(L1(행), f.pos("거래처", True, True)).Text
+            전표번호 = .Cells(L1(행), f.pos("전표번호", True, True)).Value
+        End With
+        wlx = True
+        Dim n As Integer
+        Select Case a
+        ' Date mode needs no row data, so only n is set.
+        Case "전표일자"
+            n = 1
+        Case "거래처"
+            ' A zero customer ID stops the switch, leaving both cb입력구분 and the header fields
+            ' unchanged.
+            If 거래처 = 0 Then
+                util.SIGN("거래처가 없어서 전환되지 않습니다. note: 대체거래처입력시에는 대체거래처로 전환됨.", 2, "확인바람", True, False, True)
+                Return
+            End If
+            n = 2
+            Me.mCust = 거래처
+            Me.mCustName = 거래처명
+            wlb = util.NullToNum(DBUtil.GuraeRead("거래처ID", Me.mCust, False, False))
+            wlc = util.NullToNum(DBUtil.GuraeRead("구구", Me.mCust, False, False))
+
+            ' The customer becomes fixed: its name fills both the text box and the label, the
+            ' label replaces the text box, and the lookup button is disabled.
+            tb거래처.Text = Me.mCustName
+            lb거래처.Text = Me.mCustName
+            bt상호.Enabled = False
+            tb거래처.Visible = False
+            lb거래처.Visible = True
+        Case "전표번호"
+            If 전표번호 = 0 Then
+                util.SIGN("전표번호가 없어서 전환되지 않습니다", 2, "확인바람", True, False, True)
+                Return
+            End If
+            n = 3
+            ' Setting NumericUpDown.Value outside its Minimum–Maximum range raises an exception,
+            ' so the voucher number must fall within the control's limits.
+            UpDownNO.Value = 전표번호
+            Me.mJunNo = 전표번호
+        Case "거래처전표번호"
+            ' The voucher number is checked before the customer, so a row missing both shows only
+            ' the voucher notice.
+            If 전표번호 = 0 Then
+                util.SIGN("전표번호가 없어서 전환되지 않습니다", 2, "확인바람", True, False, True)
+                Return
+            End If
+            If 거래처 = 0 Then
+                util.SIGN("거래처가 없어서 전환되지 않습니다. note: 대체거래처입력시에는 대체거래처로 전환됨.", 2, "확인바람", True, False, True)
+                Return
+            End If
+            n = 4
+            Me.mCust = 거래처
+            Me.mCustName = 거래처명
+            wlb = util.NullToNum(DBUtil.GuraeRead("거래처ID", Me.mCust, False, False))
+            wlc = util.NullToNum(DBUtil.GuraeRead("구구", Me.mCust, False, False))
+
+            tb거래처.Text = Me.mCustName
+            lb거래처.Text = Me.mCustName
+            bt상호.Enabled = False
+            tb거래처.Visible = False
+            lb거래처.Visible = True
+
+            UpDownNO.Value = 전표번호
+            Me.mJunNo = 전표번호
+        End Select
+        ' n maps to the combo index as n - 1. For example, "거래처" gives n = 2 and selects index 1.
+        ' A caption matching no case leaves n at 0, so the index becomes -1 and the selection is
+        ' cleared.
+        cb입력구분.SelectedIndex = n - 1
+    End Sub
+
+End Class

@@ -1,0 +1,285 @@
+Imports System.ComponentModel
+Imports System.Data.OleDb
+
+Imports VelnoLia.util
+Partial Public Class ITEMLISTpr
+    Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Lets the user choose a report type, a customer or supplier, branches and print options, then
+    ''' prints on a background thread while a timer polls its progress. The print click locks the
+    ''' option controls through yjx(True), creates the frmPRINT held in yjn and starts thread yiq
+    ''' running ykd. Each Timer1 tick reads yir to move the progress bar and elapsed time; once yis
+    ''' is True it unlocks the controls and shows yjn. The options travel as one 11-character
+    ''' string, each checkbox as "I" or "N" plus a two-digit sort index at positions 8–9. It is read
+    ''' on load and written back on close only when it changed.
+    ''' </summary>
+    Dim yin As Integer, yio As Integer, yip As String
+    ''' <summary>
+    ''' yiq is the print thread, yir the progress count compared against PBar1.Maximum, and yis the
+    ''' flag that makes the next tick finish the run.
+    ''' </summary>
+    Dim yiq As System.Threading.Thread, yir As Integer, yis As Boolean
+    ''' <summary>
+    ''' Start of the current print in seconds, stamped by yjx(True) and subtracted on each tick to
+    ''' get elapsed time.
+    ''' </summary>
+    Dim yit As Integer
+    ''' <summary>
+    ''' Cleared just before an Enter-key lookup, passed into G_EDIT, and set back to True after
+    ''' every lookup.
+    ''' </summary>
+    Dim yje As Boolean   '//전지점적용때문에 사용함 
+    '[CFG]---
+    Dim yjk As String, yjl As String, yjm As String
+    ''' <summary>
+    ''' A new print window is created on every print click and shown by the timer when the run ends.
+    ''' </summary>
+    Dim yjn As frmPRINT
+    ''' <summary>
+    ''' Fills the branch list and wires the head-office/branch radio buttons and tab during Load.
+    ''' </summary>
+    Dim yjo As C지점고정
+
+#Region " Windows Form Designer generated code "
+
+#End Region
+    Private Sub ITEMLISTpr_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        Dim msg As String = ""
+        msg += util.StrIF(ck소계.Checked, "I", "N")
+        msg += util.StrIF(ck재고없는품목출력.Checked, "I", "N")
+        msg += util.StrIF(ck마이너스재고포함.Checked, "I", "N")
+        msg += util.StrIF(ck이름없는.Checked, "I", "N")
+        msg += util.StrIF(ck제외.Checked, "I", "N")
+        msg += util.StrIF(ck099자유품목제외.Checked, "I", "N")
+        msg += util.StrIF(ck미등록품목출력.Checked, "I", "N")
+        ' Pads the sort index to two digits, e.g. index 3 becomes "03", so the two flags after it
+        ' always land at positions 10 and 11.
+        msg += util.STRZERO(cb품목정렬.SelectedIndex, 2)
+        msg += util.StrIF(ck소계만출력.Checked, "I", "N")
+        msg += util.StrIF(ck재고일자적용.Checked, "I", "N")
+        ' Skips the config write when no option changed since load.
+        If yjm <> msg Then
+            util.cfg(yjk, msg)
+        End If
+        ' Stops a print still running so the thread does not outlive the form.
+        If Not yiq Is Nothing Then yiq.Abort()
+    End Sub
+    Private Sub ITEMLISTpr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        KeyPreview = True   '//ENTER KEY
+        AddHandler Me.lst지점.ColumnClick, AddressOf Me.lstColumnClick
+        '//***색깔처리
+        If cfgFCOLOR = 0 Then
+            BackColor = System.Drawing.SystemColors.Control
+        Else
+            BackColor = cfg메뉴바탕색
+            F버튼색상처리(BackColor, bt양식변경, bt인쇄, bt일괄선택, bt일괄취소, bt종료, bt출력대분류, bt거래처)
+
+        End If
+        TabPage1.BackColor = BackColor : TabPage2.BackColor = BackColor
+
+        ' The carry-over year may range from svSTARTYEAR to the year of config.x가상시계 and starts at
+        ' the latest year.
+        up이월연도.Minimum = svSTARTYEAR
+        up이월연도.Maximum = config.x가상시계.Year
+        up이월연도.Value = up이월연도.Maximum
+
+        bt양식변경.Enabled = ChkPass("POS체계양식변경", 70, "")
+        cb품목정렬.DataSource = NTXITEM(-1, "", "")
+        cb품목정렬.MaxDropDownItems = 20
+        rd거래처.Checked = True
+
+        ' An empty saved value falls back to yjl, so the positional reads below always use one of
+        ' the two strings.
+        yjm = util.cfgRead(yjk, yjl, "")
+        If yjm = "" Then yjm = yjl
+        ck소계.Checked = util.BooIF(SUBS(yjm, 1, 1) = "I", True, False)
+        ck재고없는품목출력.Checked = util.BooIF(SUBS(yjm, 2, 1) = "I", True, False)
+        ck마이너스재고포함.Checked = util.BooIF(SUBS(yjm, 3, 1) = "I", True, False)
+        ck이름없는.Checked = util.BooIF(SUBS(yjm, 4, 1) = "I", True, False)
+        ck제외.Checked = util.BooIF(SUBS(yjm, 5, 1) = "I", True, False)
+        ck099자유품목제외.Checked = util.BooIF(SUBS(yjm, 6, 1) = "I", True, False)
+        ck미등록품목출력.Checked = util.BooIF(SUBS(yjm, 7, 1) = "I", True, False)
+        ' Val turns the two characters into the index, e.g. "03" gives 3.
+        cb품목정렬.SelectedIndex = CInt(Val(SUBS(yjm, 8, 2)))
+        ck소계만출력.Checked = util.BooIF(SUBS(yjm, 10, 1) = "I", True, False)
+        ck재고일자적용.Checked = util.BooIF(SUBS(yjm, 11, 1) = "I", True, False)
+
+
+        yjo.F지점준비(lst지점, rd본사, rd지점, rd본지점, Tab지점, gb본지점선택)
+
+        ' Setting a radio here fires yka, which sets the window title and may rewrite yin; any
+        ' value other than 4 or 5 selects the shortage report.
+        Select Case yin
+            Case 4 : rd재고보고서.Checked = True
+            Case 5 : rd가격표.Checked = True
+            Case Else : rd부족재고보고서.Checked = True
+        End Select
+
+        bt로트인쇄.Enabled = F특수업종(14)
+
+        '메인업무를 관리로 설정한경우에 체크함
+        If config.MAINWORK = "관리" Then
+            cb품목정렬.Enabled = False
+            bt출력대분류.Enabled = False
+            gb특별단가조건.Enabled = False
+            bt양식변경.Enabled = False
+            rd부족재고보고서.Enabled = False
+
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' A new comparer is built for the clicked column on every click, then the branch list is
+    ''' re-sorted.
+    ''' </summary>
+    Sub lstColumnClick(ByVal o As Object, ByVal e As ColumnClickEventArgs)
+        Me.lst지점.ListViewItemSorter = New VelnoLia.util.ListViewItemComparer(e.Column)
+        Me.lst지점.Sort()
+    End Sub
+    Private Sub yjv(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
+        yjw()
+        Dim nowSEC As Integer = util.ToSECOND(Now)
+        ' Elapsed seconds since yit, e.g. a start at 36000 and a tick at 36075 shows 75 seconds.
+        Dim GapSEC As Integer = nowSEC - yit
+        If GapSEC > 0 Then lbTIME.Text = util.ToTIME(GapSEC, False)
+        If yis Then
+            yjx(False)
+            ' With output mode 0 the print window opens inside n메인폼 as an MDI child; otherwise it
+            ' opens as a separate window.
+            If cfg숫자("출력", "모드", "") = 0 Then yjn.MdiParent = n메인폼
+            yjn.Show()
+        End If
+    End Sub
+    Private Sub yjw()
+        ' Updates only when a maximum is set and yir is not past it, e.g. yir 30 of 120 shows 25%.
+        If PBar1.Maximum > 0 And yir <= PBar1.Maximum Then
+            PBar1.Value = yir
+            lbPer.Text = util.ROUND((PBar1.Value / PBar1.Maximum) * 100, 1) & "%"
+        End If
+    End Sub
+    ''' <summary>
+    ''' True locks the options and starts the timer for a print; False unlocks them and stops the
+    ''' timer.
+    ''' </summary>
+    Private Sub yjx(ByVal a As Boolean)
+        If cfg모드백업중복실행 Then Exit Sub
+        ' Clearing yis here keeps the next tick from showing the print window a second time.
+        yis = False
+        Timer1.Enabled = a
+        Tab지점.Enabled = Not a
+        bt인쇄.Enabled = Not a
+        gb양식종류.Enabled = Not a
+        gb특별단가조건.Enabled = Not a
+        gb이월재고연도.Enabled = Not a
+        gb선택사항.Enabled = Not a
+        '메인업무를 관리로 설정한경우에 체크함
+        If config.MAINWORK = "관리" Then
+            cb품목정렬.Enabled = False
+            bt출력대분류.Enabled = False
+            gb특별단가조건.Enabled = False
+            bt양식변경.Enabled = False
+            rd부족재고보고서.Enabled = False
+
+        End If
+
+        If a Then           '//진행중(인쇄중)
+            ' Sets the start time that each tick measures elapsed time against.
+            yit = ToSECOND(Now)
+            bt종료.Text = "중단(&S)"
+            lb안내.Text = "환경설정 > 새창모드(알림)에서 안내윈도우 설정 및 창이 팝업되지 않게할수 있습니다."
+        Else
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            bt종료.Text = "종료(&X)"
+            lb안내.Text = ""
+        End If
+        ' Resets the progress count to 0 and redraws the bar at once.
+        yir = Nothing
+        yjw()
+
+    End Sub
+    Private Sub yjy(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
+
+        ' Key code 13 is Enter, which runs the same lookup as the button.
+        If b.KeyValue = 13 Then
+            b.Handled = True
+            yje = False
+            yjz(a, b)
+
+        End If
+
+    End Sub
+    Private Sub yjz(ByVal a As Object, ByVal b As EventArgs) Handles bt거래처.Click
+        If cfg모드백업중복실행 Then Exit Sub
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Dim fARR() As String
+        ' Customer mode searches with G_EDIT and supplier mode with S_EDIT; both return the code
+        ' at index 0 and the name at index 1.
+        If rd거래처.Checked Then fARR = G_EDIT(0, tb거래처.Text, False, yje, False, False)
+        If Not rd거래처.Checked Then fARR = S_EDIT(0, tb거래처.Text, False, False)
+        yje = True
+        ' A positive code keeps the selection and shows its name; otherwise the chosen code and
+        ' name are cleared.
+        If fARR(0) > 0 Then
+            yio = CInt(fARR(0))
+            yip = fARR(1)
+            tb거래처.Text = fARR(1)
+        Else
+            yio = Nothing
+            yip = ""
+        End If
+        Me.Cursor = System.Windows.Forms.Cursors.Arrow
+    End Sub
+    ''' <summary>
+    ''' Maps the report radio to yin and the window title: 4 for stock, 5 for price list, 26 for
+    ''' shortage.
+    ''' </summary>
+    Private Sub yka(ByVal a As Object, ByVal b As EventArgs) Handles rd재고보고서.CheckedChanged, rd가격표.CheckedChanged, rd부족재고보고서.CheckedChanged
+        If rd재고보고서.Checked Then
+            Text = "매장잔여유효기간 보고서"
+            yin = 4
+        ElseIf rd가격표.Checked Then
+            Text = "물건의 가격리스트"
+            yin = 5
+        Else
+            Text = "부족재고 보고서"
+            yin = 26
+        End If
+    End Sub
+    Private Sub ykb(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
+        ' The button text is the state: "종료(&X)" closes the form, while the stop text means a
+        ' print is running and must be aborted first.
+        If bt종료.Text.Trim = "종료(&X)" Then
+            Me.Close()
+        Else
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            yiq.Abort()
+            yjx(False)
+        End If
+    End Sub
+    Private Sub ykc(ByVal a As Object, ByVal b As EventArgs) Handles bt인쇄.Click
+        If cfg모드백업중복실행 Then Exit Sub
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        ' A failed JEGOCHECK restores the cursor and returns before any thread or print window is
+        ' created.
+        If JEGOCHECK(Nothing, Nothing) = False Then
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            Return
+        End If
+        ' Printing only subtotals forces subtotals on.
+        If ck소계만출력.Checked = True Then
+            ck소계.Checked = True
+        End If
+        yjx(True)
+        '//새로운 폼생성(팝업창or내장형중: 선택사용)
+        yjn = New frmPRINT()
+        ' Registers the print window in al독립폼 together with an empty text.
+        al독립폼.Add(New Object() {yjn, ""}) '//사용하는 곳별로 다르게 text을 전달함
+        yiq = New System.Threading.Thread(AddressOf ykd)
+        yiq.Start()
+
+    End Sub
+
+
+
+
+End Class

@@ -1,0 +1,82 @@
+Partial Public Class ItemGet
+    Inherits System.Windows.Forms.Form
+    Private Sub xuy()
+        ' Assigning a new ArrayList rather than clearing the old one drops anything added earlier,
+        ' and a reference taken to the previous list keeps its old contents.
+        xsx = New ArrayList
+        ' A pair of empty strings fills index 0, so the first labelled item sits at index 1.
+        xsx.Add(New String() {"", ""})
+        xsx.Add(New String() {"학력", cf_siz4})
+        xsx.Add(New String() {"유학경험", cf_siz4})
+        xsx.Add(New String() {"신체적장애", cf_siz3})
+        xsx.Add(New String() {"특기사항", cf_siz4})
+        xsx.Add(New String() {"발성/낭독", cf_siz3})
+        xsx.Add(New String() {"전달력", cf_siz3})
+        xsx.Add(New String() {"즉흥성", cf_siz3})
+        xsx.Add(New String() {"다른언어구사력", cf_siz3})
+        xsx.Add(New String() {"TV/프로출연경험", cf_siz3})
+        xsx.Add(New String() {"영화/드라마", cf_siz3})
+        xsx.Add(New String() {"상업광고", cf_siz3})
+        xsx.Add(New String() {"콘서트/공연", cf_siz3})
+        xsx.Add(New String() {"뮤지컬/연극", cf_siz3})
+        xsx.Add(New String() {"가족배우", cf_siz3})
+        xsx.Add(New String() {"독립/자주배우", cf_siz3})
+        xsx.Add(New String() {"패션쇼", cf_siz3})
+        xsx.Add(New String() {"언어능력", cf_siz3})
+        xsx.Add(New String() {"확성능력", cf_siz3})
+        xsx.Add(New String() {"단편영화", cf_siz3})
+        ' This label also appears at index 4 and index 30, so only position separates the three
+        ' entries.
+        xsx.Add(New String() {"특기사항", cf_siz4})
+        xsx.Add(New String() {"모니터링", cf_siz3})
+        xsx.Add(New String() {"광고노출", cf_siz3})
+        xsx.Add(New String() {"시사/포커스", cf_siz4})
+        xsx.Add(New String() {"실제온라인광고물", cf_siz4})
+        xsx.Add(New String() {"실제광고스팟물", cf_siz4})
+        xsx.Add(New String() {"캠패인경험", cf_siz4})
+        xsx.Add(New String() {"마케팅경험", cf_siz4})
+        xsx.Add(New String() {"광고/홍보경험", cf_siz4})
+        xsx.Add(New String() {"바이럴마케팅경험", cf_siz4})
+        xsx.Add(New String() {"특기사항", cf_siz4})
+        xsx.Add(New String() {"취미", cf_siz5})
+        xsx.Add(New String() {"노래실력", cf_siz3})
+        xsx.Add(New String() {"춤실력", cf_siz3})
+        xsx.Add(New String() {"운동실력", cf_siz3})
+        xsx.Add(New String() {"자동차면허", cf_siz3})
+        xsx.Add(New String() {"오토/수동", cf_siz3})
+        xsx.Add(New String() {"외국어능력", cf_siz4})
+        ' This is the only entry sized with cf_siz6.
+        xsx.Add(New String() {"자기소개", cf_siz6})
+        xsx.Add(New String() {"주특기", cf_siz5})
+        xsx.Add(New String() {"TV/프로연기경험", cf_siz3})
+        xsx.Add(New String() {"영화/드라마", cf_siz3})
+        xsx.Add(New String() {"콘서트/공연", cf_siz3})
+        xsx.Add(New String() {"뮤지컬/연극", cf_siz3})
+        xsx.Add(New String() {"광고경험", cf_siz3})
+        xsx.Add(New String() {"유학경험", cf_siz4})
+        xsx.Add(New String() {"음악감독연주", cf_siz5})
+        xsx.Add(New String() {"음악연주", cf_siz5})
+        xsx.Add(New String() {"연주위치", cf_siz4})
+        ' This is the only entry sized with cf_siz1.
+        xsx.Add(New String() {"앙상블", cf_siz1})
+        xsx.Add(New String() {"유학경험", cf_siz4})
+        xsx.Add(New String() {"광고노출", cf_siz3})
+        xsx.Add(New String() {"광고출연경험", cf_siz3})
+        xsx.Add(New String() {"온라인광고물출연", cf_siz4})
+        xsx.Add(New String() {"반복측정조사", cf_siz4})
+        xsx.Add(New String() {"특수표적조사", cf_siz4})
+        xsx.Add(New String() {"외국어능력", cf_siz4})
+        xsx.Add(New String() {"모니터링", cf_siz3})
+        xsx.Add(New String() {"언어능력", cf_siz3})
+        xsx.Add(New String() {"확성능력", cf_siz3})
+        xsx.Add(New String() {"단편영화", cf_siz3})
+        xsx.Add(New String() {"연출경험", cf_siz3})
+        ' This is the third entry with this label, after index 19 and index 60, and Count includes
+        ' every copy.
+        xsx.Add(New String() {"단편영화", cf_siz3})
+        xsx.Add(New String() {"온라인광고물출연", cf_siz4})
+        xsx.Add(New String() {"캠페인경험", cf_siz4})
+        ' This last entry sits at index 65, so Count is 66 after xuy runs.
+        xsx.Add(New String() {"마케팅경험", cf_siz4})
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class ItemGet
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,48 @@
+Partial Public Class JEGODAY
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Returns True when the row should be printed, rereading the option controls on every call and
+    ''' testing them against the Decimal fields.
+    ''' </summary>
+    Private Function abui(ByVal row As Integer) As Boolean
+
+        ' When this check returns True, the row is rejected before any option is looked at.
+        If (VelnoLia.BdmAuthClass.msbAuth(12864)) Then Return False
+
+        If ck전체출력.Checked Then
+            Return True
+        Else
+            ' Runs before any of the Decimal fields below are read for this row.
+            Call abua(row)
+            abui = True
+
+            ' With exclusion on, the tests use > 0, so negatives count as empty; for example, abmh
+            ' = -3 under rd기말재고 is dropped here but kept by the Else branch, which tests <> 0.
+            If ck마이너스재고제외.Checked = True Then
+
+                ' Each clause is True unless its radio is checked, so only the checked radio's
+                ' condition applies; the eight abn fields form the movement test and abmd or abmh
+                ' the stock test.
+                abui = abui _
+                    AndAlso (Not rd입출고있는품목only.Checked OrElse (abnq > 0 Or abnr > 0 Or abnu > 0 Or abnv > 0 Or abns > 0 Or abnt > 0 Or abnw > 0 Or abnx > 0)) _
+                    AndAlso (Not rd기말재고.Checked OrElse abmh > 0) _
+                    AndAlso (Not rd입출고OR재고있는품목only.Checked OrElse (abmd > 0 Or abmh > 0 Or abnq > 0 Or abnr > 0 Or abnu > 0 Or abnv > 0 Or abns > 0 Or abnt > 0 Or abnw > 0 Or abnx > 0)) _
+                    AndAlso (Not rd입출고AND재고있는품목only.Checked OrElse ((abmd > 0 Or abmh > 0) And (abnq > 0 Or abnr > 0 Or abnu > 0 Or abnv > 0 Or abns > 0 Or abnt > 0 Or abnw > 0 Or abnx > 0))) _
+                    AndAlso (Not rd입출고없고재고있는품목only.Checked OrElse ((abmd > 0 Or abmh > 0) And (abnq = 0 And abnr = 0 And abnu = 0 And abnv = 0 And abns = 0 And abnt = 0 And abnw = 0 And abnx = 0)))
+            Else
+                abui = abui _
+                    AndAlso (Not rd입출고있는품목only.Checked OrElse (abnq <> 0 Or abnr <> 0 Or abnu <> 0 Or abnv <> 0 Or abns <> 0 Or abnt <> 0 Or abnw <> 0 Or abnx <> 0)) _
+                    AndAlso (Not rd기말재고.Checked OrElse abmh <> 0) _
+                    AndAlso (Not rd입출고OR재고있는품목only.Checked OrElse (abmd <> 0 Or abmh <> 0 Or abnq <> 0 Or abnr <> 0 Or abnu <> 0 Or abnv <> 0 Or abns <> 0 Or abnt <> 0 Or abnw <> 0 Or abnx <> 0)) _
+                    AndAlso (Not rd입출고AND재고있는품목only.Checked OrElse ((abmd <> 0 Or abmh <> 0) And (abnq <> 0 Or abnr <> 0 Or abnu <> 0 Or abnv <> 0 Or abns <> 0 Or abnt <> 0 Or abnw <> 0 Or abnx <> 0))) _
+                    AndAlso (Not rd입출고없고재고있는품목only.Checked OrElse ((abmd <> 0 Or abmh <> 0) And (abnq = 0 And abnr = 0 And abnu = 0 And abnv = 0 And abns = 0 And abnt = 0 And abnw = 0 And abnx = 0)))
+
+            End If
+            ' Applies in both branches, and abmj is read only here.
+            abui = abui _
+             AndAlso (Not rd마이너스현재고only.Checked OrElse abmj < 0)
+        End If
+    End Function
+
+End Class

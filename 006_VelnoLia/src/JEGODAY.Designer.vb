@@ -1,0 +1,54 @@
+Partial Class JEGODAY
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbPer As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents gb선택사항 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb포함조건 As System.Windows.Forms.GroupBox
+    Friend WithEvents bt종료 As System.Windows.Forms.Button
+    Friend WithEvents bt인쇄 As System.Windows.Forms.Button
+    Friend WithEvents ck재고금액평가 As System.Windows.Forms.CheckBox
+    Friend WithEvents cb재고평가법 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbTIME As System.Windows.Forms.Label
+    Friend WithEvents gb출력기간 As System.Windows.Forms.GroupBox
+    Friend WithEvents Tab지점 As System.Windows.Forms.TabControl
+    Friend WithEvents gb본지점선택 As System.Windows.Forms.GroupBox
+    Friend WithEvents ck관리코드출력 As System.Windows.Forms.CheckBox
+    Friend WithEvents gb품목구분 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ck영세 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck예비 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck면세 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck과세 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck반제품 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck재공품 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck부재료 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck원재료 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck제품 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck상품 As System.Windows.Forms.CheckBox
+    Friend WithEvents rd입출고있는품목only As System.Windows.Forms.RadioButton
+    Friend WithEvents rd입출고OR재고있는품목only As System.Windows.Forms.RadioButton
+    Friend WithEvents rd기말재고 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdonly해제 As System.Windows.Forms.RadioButton
+    Friend WithEvents rd입출고AND재고있는품목only As System.Windows.Forms.RadioButton
+    Friend WithEvents ck오늘 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck소계만출력 As System.Windows.Forms.CheckBox
+    Friend WithEvents rd입출고없고재고있는품목only As System.Windows.Forms.RadioButton
+    Friend WithEvents rd마이너스현재고only As System.Windows.Forms.RadioButton
+    Friend WithEvents ck마이너스재고제외 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt전년 As System.Windows.Forms.Button
+    Friend WithEvents bt금년 As System.Windows.Forms.Button
+    Friend WithEvents bt금주 As System.Windows.Forms.Button
+    Friend WithEvents bt전월 As System.Windows.Forms.Button
+    Friend WithEvents bt금월 As System.Windows.Forms.Button
+    Friend WithEvents bt오늘 As System.Windows.Forms.Button
+    Friend WithEvents bt전일 As System.Windows.Forms.Button
+    Friend WithEvents bt전주 As System.Windows.Forms.Button
+    Friend WithEvents bt도움말 As System.Windows.Forms.Button
+    Friend WithEvents bt매입처 As System.Windows.Forms.Button
+    Friend WithEvents lb매입처 As System.Windows.Forms.Label
+    Friend WithEvents lb안내 As System.Windows.Forms.Label
+    Friend WithEvents btSQL고속인쇄 As System.Windows.Forms.Button
+    Friend WithEvents ck한건소계표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt양식변경 As System.Windows.Forms.Button
+End Class

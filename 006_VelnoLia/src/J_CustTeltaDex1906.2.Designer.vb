@@ -1,0 +1,53 @@
+Partial Class J_CustTeltaDex1906
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents fp As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents fpS As FarPoint.Win.Spread.SheetView
+    Friend WithEvents gb출력기간 As System.Windows.Forms.GroupBox
+    Friend WithEvents bt전일 As System.Windows.Forms.Button
+    Friend WithEvents bt전주 As System.Windows.Forms.Button
+    Friend WithEvents bt금주 As System.Windows.Forms.Button
+    Friend WithEvents bt전월 As System.Windows.Forms.Button
+    Friend WithEvents bt금월 As System.Windows.Forms.Button
+    Friend WithEvents bt오늘 As System.Windows.Forms.Button
+    Friend WithEvents dt2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents bt계좌거래내역 As System.Windows.Forms.Button
+    Friend WithEvents tm결과찾기 As System.Windows.Forms.Timer
+    Friend WithEvents bt리스트검색 As System.Windows.Forms.Button
+    Friend WithEvents tb검색 As System.Windows.Forms.TextBox
+    Friend WithEvents tm자동검색 As System.Windows.Forms.Timer
+    Friend WithEvents lb조회일시 As System.Windows.Forms.Label
+    Friend WithEvents lb안내 As System.Windows.Forms.Label
+    Friend WithEvents pb시디 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cb입출금 As System.Windows.Forms.ComboBox
+    Friend WithEvents bt액셀출력 As System.Windows.Forms.Button
+    Friend WithEvents bt전표연결 As System.Windows.Forms.Button
+    Friend WithEvents bt더미 As System.Windows.Forms.Button
+    Friend WithEvents tm1000ms컨트롤 As System.Windows.Forms.Timer
+    Friend WithEvents bt저장된계좌조회 As System.Windows.Forms.Button
+    Friend WithEvents ctFAQ As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctmJavaCheck As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm도움말 As System.Windows.Forms.MenuItem
+    Friend WithEvents cb은행명 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn통장등록 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents btDB검색 As System.Windows.Forms.Button
+    Friend WithEvents JProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents JTimerPer As System.Windows.Forms.Timer
+    Friend WithEvents lbPer As System.Windows.Forms.Label
+    Friend WithEvents JTimerChkError As System.Windows.Forms.Timer
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents lb회사정보 As System.Windows.Forms.Label
+    Friend WithEvents btn회사변경 As System.Windows.Forms.Button
+    Friend WithEvents btnHistory As System.Windows.Forms.Button
+    Friend WithEvents btn설정 As System.Windows.Forms.Button
+    Friend WithEvents btn도움말 As System.Windows.Forms.Button
+    Friend WithEvents btn가수금제외 As System.Windows.Forms.Button
+    Friend WithEvents fpCopy As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents fpCopyS As FarPoint.Win.Spread.SheetView
+End Class

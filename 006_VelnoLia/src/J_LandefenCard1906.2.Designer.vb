@@ -1,0 +1,57 @@
+Partial Class J_LandefenCard1906
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gb출력기간 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents btDB검색 As System.Windows.Forms.Button
+    Friend WithEvents tb검색 As System.Windows.Forms.TextBox
+    Friend WithEvents btn카드등록 As System.Windows.Forms.Button
+    Friend WithEvents cb카드명 As System.Windows.Forms.ComboBox
+    Friend WithEvents pb시디 As System.Windows.Forms.PictureBox
+    Friend WithEvents bt저장된계좌조회 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents bt전일 As System.Windows.Forms.Button
+    Friend WithEvents bt전주 As System.Windows.Forms.Button
+    Friend WithEvents bt금주 As System.Windows.Forms.Button
+    Friend WithEvents bt전월 As System.Windows.Forms.Button
+    Friend WithEvents bt금월 As System.Windows.Forms.Button
+    Friend WithEvents bt오늘 As System.Windows.Forms.Button
+    Friend WithEvents dt2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents bt계좌거래내역 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents fp As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents fpS As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lbPer As System.Windows.Forms.Label
+    Friend WithEvents JProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents bt액셀출력 As System.Windows.Forms.Button
+    Friend WithEvents lb안내 As System.Windows.Forms.Label
+    Friend WithEvents lb조회일시 As System.Windows.Forms.Label
+    Friend WithEvents rb카드사 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb여신 As System.Windows.Forms.RadioButton
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents pn카드사 As System.Windows.Forms.Panel
+    Friend WithEvents pn여신 As System.Windows.Forms.Panel
+    Friend WithEvents lb여신아이디 As System.Windows.Forms.Label
+    Friend WithEvents btn아이디등록 As System.Windows.Forms.Button
+    Friend WithEvents JTimerPer As System.Windows.Forms.Timer
+    Friend WithEvents JTimerChkError As System.Windows.Forms.Timer
+    Friend WithEvents cb일자기준 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents lb회사정보 As System.Windows.Forms.Label
+    Friend WithEvents btn회사변경 As System.Windows.Forms.Button
+    Friend WithEvents lb카드내역안내 As System.Windows.Forms.Label
+    Friend WithEvents btnHistory As System.Windows.Forms.Button
+    Friend WithEvents btn도움말 As System.Windows.Forms.Button
+    Friend WithEvents fpCopy As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents fpCopyS As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btn매출일괄 As System.Windows.Forms.Button
+    Friend WithEvents chk전표입력숨기기 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk한전표 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+End Class

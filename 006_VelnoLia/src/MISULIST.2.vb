@@ -1,0 +1,4 @@
+Partial Public Class MISULIST
+    Inherits System.Windows.Forms.Form
+
+End Class

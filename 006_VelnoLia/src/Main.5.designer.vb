@@ -1,0 +1,54 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ct즐겨찾기제거 As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctm즐겨찾기제거 As System.Windows.Forms.MenuItem
+    Friend WithEvents ct즐겨찾기추가 As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctm즐겨찾기추가 As System.Windows.Forms.MenuItem
+    Friend WithEvents tb검색 As System.Windows.Forms.TextBox
+    Friend WithEvents fp즐겨찾기 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents fp즐겨찾기S As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lb검색열지우기 As System.Windows.Forms.Label
+    Friend WithEvents Menu현재창즐겨찾기추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cts즐겨찾기추가삭제 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 즐겨찾기추가ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 즐겨찾기삭제ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bt종료 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ctm계정과목변경 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm계정전기이월수정 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu판매1_22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu판매1_23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents pn마감이월 As System.Windows.Forms.Panel
+    Friend WithEvents bt마감이월 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lb마감이월 As System.Windows.Forms.Label
+    Friend WithEvents bt강제이월취소 As System.Windows.Forms.Button
+    Friend WithEvents bt이월도움말 As System.Windows.Forms.Button
+    Friend WithEvents imglst추억2016 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStrip2016 As System.Windows.Forms.ToolStrip
+    Friend WithEvents bt전체입력2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt매출2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt매입2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt견적2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt거래처2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt품목2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt계산서2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt거래장2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt미수장2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt품목장2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt수불장2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt환경2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt일정2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt메신저2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt도움말2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt백업2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt충전2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt종료2016 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Menu판매2_5 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class MainMenuSelector
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MainMenuDR As System.Windows.Forms.MainMenu
+    Public WithEvents Menu판매 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_10 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_11 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_12 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_13 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_14 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_15 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_16 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_17 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_18 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_19 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_20 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매1_21 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매2_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매2_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매2_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매2_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매2_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar1_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매3_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매3_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매3_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem51 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매3_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem53 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매3_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar1_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_7 As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,15 @@
+Imports System.Data.SqlClient
+Imports System.Web.Mail
+Partial Public Class MainMenuSelector
+    Inherits System.Windows.Forms.Form
+
+
+#Region " Windows 폼 디자이너에서 생성한 코드 "
+
+#End Region
+
+
+
+
+
+End Class

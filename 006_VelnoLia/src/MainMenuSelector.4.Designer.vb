@@ -1,0 +1,56 @@
+Partial Public Class MainMenuSelector
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Menu원장5_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장5_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장5_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar4_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장8 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar4_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장9_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장9_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장10 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장10_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu원장10_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu어음 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu어음1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem147 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu어음2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu어음3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem155 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu어음4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu어음5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu어음6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem186 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem189 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm계정과목변경 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm계정전기이월수정 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_10 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_11 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_12 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_13 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_14 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_15 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타5_16 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm매장선택 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm품목정의 As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class MainMenuSelector
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctm대분류별할인 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm기타공통처리 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm받을어음할인한도 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm현황용거래처 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm급여수당항목 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm예비 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_10 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_11 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_12 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_13 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_14 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_15 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_16 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_17 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_18 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_19 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_20 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_21 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_22 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_23 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_24 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_25 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_26 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_27 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_28 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_29 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_30 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_31 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_32 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타6_33 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem192 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타9 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem196 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu기타10 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu서비스 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu서비스1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu서비스2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu서비스3 As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,125 @@
+<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class MainMenuSelector
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+    ''' <summary>
+    ''' Declares the state of a menu-picking window: one legacy Windows Forms MainMenu, a long run
+    ''' of MenuItem fields that can be hung beneath it, two public result fields and twenty-six
+    ''' ArrayList fields. Every MenuItem field is declared WithEvents, so any handler written with a
+    ''' Handles clause against one of them is attached whenever an object is assigned to that field,
+    ''' and detached from the object it held before. The result fields are plain public variables
+    ''' rather than properties, so code that shows the window reads them directly afterwards, and
+    ''' nothing in these declarations gives them a value. The components container can hold
+    ''' IComponent instances so that one Dispose call on it disposes them all together. Each
+    ''' ArrayList field starts as Nothing and needs a New ArrayList before anything can be added to
+    ''' it.
+    ''' </summary>
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Menu판매5_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매5_9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매6_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매6_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매6_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매7_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar1_7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_10 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_11 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_12 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_13 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매9_14 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar1_9 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu판매10 As System.Windows.Forms.MenuItem
+    ''' <summary>
+    ''' Index is the zero-based position of an item within its parent's MenuItems collection, and it
+    ''' can be set. Suppose a parent holds three items at Index 0, 1 and 2. Setting the last one's
+    ''' Index to 0 moves it to the front, and the other two shift to 1 and 2.
+    ''' </summary>
+    Friend WithEvents Menu고객 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar2_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuBar2_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객5 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객5_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객5_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객5_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객5_4 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객6 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객6_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객6_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu고객6_3 As System.Windows.Forms.MenuItem
+#End Region
+
+    ''' <summary>
+    ''' A String field holds Nothing until it is assigned. Calling an instance member such as Length
+    ''' on it before then throws NullReferenceException, whereas the VB function Len returns 0 for
+    ''' Nothing.
+    ''' </summary>
+    Public ReturnMenu As String
+    ''' <summary>
+    ''' An Integer field starts at 0, and 0 is also the Index of the first entry in any MenuItems
+    ''' collection. The value alone therefore does not show whether an assignment ever happened.
+    ''' </summary>
+    Public Returnindex As Integer
+    ''' <summary>
+    ''' An ArrayList stores every element as Object. Value types are boxed on Add and must be cast
+    ''' back with CType or DirectCast when read. Indexes are zero-based, so a list of three items
+    ''' accepts 0 to 2, and reading at 3 throws ArgumentOutOfRangeException.
+    ''' </summary>
+    Private menuList1 As System.Collections.ArrayList
+    Private menuList2 As System.Collections.ArrayList
+    Private menuList3 As System.Collections.ArrayList
+    Private menuList4 As System.Collections.ArrayList
+    Private menuList5 As System.Collections.ArrayList
+    Private menuList6 As System.Collections.ArrayList
+    Private menuList7 As System.Collections.ArrayList
+    Private menuList8 As System.Collections.ArrayList
+    Private menuList9 As System.Collections.ArrayList
+    Private menuList10 As System.Collections.ArrayList
+    Private menuList11 As System.Collections.ArrayList
+    Private menuList12 As System.Collections.ArrayList
+    Private menuList13 As System.Collections.ArrayList
+    Private menuList14 As System.Collections.ArrayList
+    Private menuList15 As System.Collections.ArrayList
+    Private menuList16 As System.Collections.ArrayList
+    Private menuList17 As System.Collections.ArrayList
+    Private menuList18 As System.Collections.ArrayList
+    Private menuList19 As System.Collections.ArrayList
+    Private menuList20 As System.Collections.ArrayList
+    Private menuList21 As System.Collections.ArrayList
+    Private menuList22 As System.Collections.ArrayList
+    Private menuList23 As System.Collections.ArrayList
+    Private menuList24 As System.Collections.ArrayList
+    Private menuList25 As System.Collections.ArrayList
+    ''' <summary>
+    ''' An ArrayList grows its capacity by doubling when full, so Add does not fail for lack of room
+    ''' in normal use. Count, not Capacity, gives the number of elements actually stored, and it
+    ''' starts at 0 after New.
+    ''' </summary>
+    Private menuList26 As System.Collections.ArrayList
+
+End Class

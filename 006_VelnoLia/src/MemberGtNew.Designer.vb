@@ -1,0 +1,52 @@
+Partial Class MemberGtNew
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tb부서 As System.Windows.Forms.TextBox
+    Friend WithEvents tb직장 As System.Windows.Forms.TextBox
+    Friend WithEvents tb관리코드 As System.Windows.Forms.TextBox
+    Friend WithEvents tb성명 As System.Windows.Forms.TextBox
+    Friend WithEvents bt사진찾기 As System.Windows.Forms.Button
+    Friend WithEvents pb품목사진 As System.Windows.Forms.PictureBox
+    Friend WithEvents bt우편번호2 As System.Windows.Forms.Button
+    Friend WithEvents bt우편번호1 As System.Windows.Forms.Button
+    Friend WithEvents bt중복검사 As System.Windows.Forms.Button
+    Friend WithEvents cb성별 As System.Windows.Forms.ComboBox
+    Friend WithEvents dt생일 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt결혼 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt등록 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents bt취소 As System.Windows.Forms.Button
+    Friend WithEvents bt저장 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button26 As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents tb주소2 As System.Windows.Forms.TextBox
+    Friend WithEvents cb이메일 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,42 @@
+Imports System.Runtime.InteropServices
+
+''' <summary>
+''' Switches the monitor off by sending one message through the user32 SendMessage function from the
+''' shared Disable method. The class carries no state, so callers use Disable without creating an
+''' instance. A SendInput import and a matching mouse-input structure are declared alongside it.
+''' </summary>
+Public Class Monitor
+
+    Public Shared Sub Disable()
+        Dim intReturn As IntPtr
+        ' SendMessage returns only after the receiving windows have handled the message, so
+        ' Disable blocks until then.
+        intReturn = SendMessage(New IntPtr(&HFFFF), &H112, &HF170, New IntPtr(2))
+    End Sub
+
+    Public Shared Sub Enable()
+    End Sub
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    <DllImport("user32.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
+    Private Shared Function SendMessage(ByVal p0 As System.IntPtr, ByVal p1 As UInt32, ByVal p2 As System.IntPtr, ByVal p3 As System.IntPtr) As System.IntPtr
+    End Function
+
+    <DllImport("user32.dll", SetLastError:=True)> _
+    Private Shared Function SendInput(<[In]()> ByVal nInputs As System.UInt32, <[In](), MarshalAs(UnmanagedType.LPArray, ArraySubType:=UnmanagedType.Struct, SizeParamIndex:=0)> ByVal pInputs() As MOUSEINPUT, _
+    <[In]()> ByVal cbSize As Integer) As System.UInt32
+    End Function
+
+    Private Structure MOUSEINPUT
+        Dim type As Integer
+        Dim dx As Integer
+        Dim dy As Integer
+        Dim mouseData As Integer
+        Dim dwFlags As Integer
+        Dim time As Integer
+        Dim dwExtraInfo As System.IntPtr
+    End Structure
+End Class

@@ -1,0 +1,67 @@
+Partial Class POSconfig
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDoVat As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbDanga1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDanga1000 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDanga100 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDanga10 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents UpDown수량허용자리수 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents rd금전함사용 As System.Windows.Forms.RadioButton
+    Friend WithEvents rd금전함사용안함 As System.Windows.Forms.RadioButton
+    Friend WithEvents gbBasicCode As System.Windows.Forms.GroupBox
+    Friend WithEvents lblSawonName As System.Windows.Forms.Label
+    Friend WithEvents lblJiJomName As System.Windows.Forms.Label
+    Friend WithEvents lblDcName As System.Windows.Forms.Label
+    Friend WithEvents lblSomaeName As System.Windows.Forms.Label
+    Friend WithEvents lblSawonCode As System.Windows.Forms.Label
+    Friend WithEvents lblJijomCode As System.Windows.Forms.Label
+    Friend WithEvents lblDcCode As System.Windows.Forms.Label
+    Friend WithEvents lblSomaeCode As System.Windows.Forms.Label
+    Friend WithEvents btSearchSawonCode As System.Windows.Forms.Button
+    Friend WithEvents btSearchDcCode As System.Windows.Forms.Button
+    Friend WithEvents btSearchSomaeCode As System.Windows.Forms.Button
+    Friend WithEvents btSearchJiJomCode As System.Windows.Forms.Button
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbRound As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCut As System.Windows.Forms.RadioButton
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents gbSelectPrt As System.Windows.Forms.GroupBox
+    Friend WithEvents rbSelectMiniPrt As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSelectNormalPrt As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkPrtVatCalc As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPrtVatNoCalc As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbCallVatItemNameForm As System.Windows.Forms.CheckBox
+    Friend WithEvents tbItemNameNoVat As System.Windows.Forms.TextBox
+    Friend WithEvents tbItemNameVAT As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents tbprtTopMargin As System.Windows.Forms.TextBox
+    Friend WithEvents tbprtLeftMargin As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents btSelectPrt As System.Windows.Forms.Button
+    Friend WithEvents tbPrtName As System.Windows.Forms.TextBox
+    Friend WithEvents rb프린터드라이버방식 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb프린터직접연결방식콤포트 As System.Windows.Forms.RadioButton
+    Friend WithEvents cbPrtPort As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbIpgumList As System.Windows.Forms.CheckBox
+    Friend WithEvents cbPrtJan As System.Windows.Forms.CheckBox
+#End Region
+End Class

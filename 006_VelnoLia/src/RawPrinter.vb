@@ -1,0 +1,31 @@
+Imports System.IO
+
+Module RawPrinter
+
+    Dim sw As System.IO.StreamWriter
+
+    Sub Print_Start()
+        Try
+            ' Opens RAW_DIR for appending, using code page 949 encoding; any failure is swallowed.
+            sw = New IO.StreamWriter(RAW_DIR, True, System.Text.Encoding.GetEncoding(949))
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Sub Print_End()
+        Try
+            ' Closing first flushes the buffered text, so the copy below sees the whole file.
+            sw.Close()
+            ' Printing_Use always returns True, so this copy always runs.
+            If Printing_Use() Then File.Copy(RAW_DIR, RAW_PORT)
+            If System.IO.File.Exists(XDIR & "\PRINTER\rawprint.txt") Then
+                File.Delete(XDIR & "\PRINTER\rawprint.txt")
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Public Function Printing_Use() As Boolean
+        Printing_Use = True
+    End Function
+End Module

@@ -1,0 +1,56 @@
+Partial Class Schedule
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents dt1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents FpMonth As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpMonthS As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FpWeek As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpWeekS As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FpDay As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpDayS As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cb시작시 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cb시작분 As System.Windows.Forms.ComboBox
+    Friend WithEvents cb반복주기 As System.Windows.Forms.ComboBox
+    Friend WithEvents cb알람 As System.Windows.Forms.ComboBox
+    Friend WithEvents bt추가 As System.Windows.Forms.Button
+    Friend WithEvents bt삭제 As System.Windows.Forms.Button
+    Friend WithEvents bt수정 As System.Windows.Forms.Button
+    Friend WithEvents ckID별 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt저장 As System.Windows.Forms.Button
+    Friend WithEvents tb비고 As System.Windows.Forms.TextBox
+    Friend WithEvents ck완료포함 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt종료 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents bt전월 As System.Windows.Forms.Button
+    Friend WithEvents bt다음달 As System.Windows.Forms.Button
+    Friend WithEvents bt오늘 As System.Windows.Forms.Button
+    Friend WithEvents ck공개only As System.Windows.Forms.CheckBox
+    Friend WithEvents dtEdit As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Fp반복 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Fp반복S As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents lb음력 As System.Windows.Forms.Label
+    Friend WithEvents Web오늘 As System.Windows.Forms.WebBrowser
+    Friend WithEvents ck컬러표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents tm_5sec As System.Windows.Forms.Timer
+    Friend WithEvents ck만기어음 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck주문관리 As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents bt검색 As System.Windows.Forms.Button
+    Friend WithEvents tb검색 As System.Windows.Forms.TextBox
+    Friend WithEvents dt기간2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt기간1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents bt폰트 As System.Windows.Forms.Button
+    Friend WithEvents FontDlg As System.Windows.Forms.FontDialog
+    Friend WithEvents cb휴일넘김 As System.Windows.Forms.ComboBox
+    Friend WithEvents bt메모장 As System.Windows.Forms.Button
+    Friend WithEvents bt계산기 As System.Windows.Forms.Button
+    Friend WithEvents bt인쇄 As System.Windows.Forms.Button
+End Class

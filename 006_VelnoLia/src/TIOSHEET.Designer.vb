@@ -1,0 +1,52 @@
+Partial Class TIOSHEET
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lb전화제목 As System.Windows.Forms.Button
+    Friend WithEvents lb주소제목 As System.Windows.Forms.Button
+    Friend WithEvents bt거래처비고제목 As System.Windows.Forms.Button
+    Friend WithEvents lb전잔액 As System.Windows.Forms.Button
+    Friend WithEvents lb출고액 As System.Windows.Forms.Button
+    Friend WithEvents lb부가세 As System.Windows.Forms.Button
+    Friend WithEvents lb합계금 As System.Windows.Forms.Button
+    Friend WithEvents lb입금액 As System.Windows.Forms.Button
+    Friend WithEvents lb잔액 As System.Windows.Forms.Button
+    Friend WithEvents ctm거래표출력조건창 As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents bt거래표 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt세금서 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt할인 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt부가세 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt입출금 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt삭제 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt조회 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt기타 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt셋트판매 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt저장 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bt종료 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ts핫키안내 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents bt오늘 As System.Windows.Forms.Button
+    Friend WithEvents bt어제 As System.Windows.Forms.Button
+    Friend WithEvents bt내일 As System.Windows.Forms.Button
+    Friend WithEvents bt다음달 As System.Windows.Forms.Button
+    Friend WithEvents bt전월 As System.Windows.Forms.Button
+    Friend WithEvents Fp달력 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Fps달력 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents ctm연간거래현황 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm연간거래현황대체 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm사원조회 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm사원수정 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm공거래표인쇄 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm팩스요금 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm입력시각조회 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm원격프린트로인쇄 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm최근이메일발송내역조회 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm운송장인쇄 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm단위란양식변경 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm발수신변경 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm금액환경6 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm제품라벨일괄 As System.Windows.Forms.MenuItem
+    Friend WithEvents lb총무게 As System.Windows.Forms.Label
+    Friend WithEvents ctm복사쓰기반품처리 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm초기설정복원 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmLOT조회 As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class WONJANG
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lst계정 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents bt거래처 As System.Windows.Forms.Button
+    Friend WithEvents bt사원 As System.Windows.Forms.Button
+    Friend WithEvents bt품명 As System.Windows.Forms.Button
+    Friend WithEvents ck개별거래처 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck개별사원 As System.Windows.Forms.CheckBox
+    Friend WithEvents lbPer As System.Windows.Forms.Label
+    Friend WithEvents PBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents lbTIME As System.Windows.Forms.Label
+    Friend WithEvents gb처리 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb장부 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb출력기간 As System.Windows.Forms.GroupBox
+    Friend WithEvents ck개별품목 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt더미 As System.Windows.Forms.Button
+    Friend WithEvents ck외부파일작성용 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents bt일괄취소 As System.Windows.Forms.Button
+    Friend WithEvents bt일괄선택 As System.Windows.Forms.Button
+    Friend WithEvents rd본지점 As System.Windows.Forms.RadioButton
+    Friend WithEvents rd지점 As System.Windows.Forms.RadioButton
+    Friend WithEvents rd본사 As System.Windows.Forms.RadioButton
+    Friend WithEvents lst지점 As System.Windows.Forms.ListView
+    Friend WithEvents gb본지점선택 As System.Windows.Forms.GroupBox
+    Friend WithEvents Tab지점및옵션 As System.Windows.Forms.TabControl
+    Friend WithEvents ck구분선표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck반제품 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck재공품 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck부재료 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck원재료 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck제품 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck상품 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck예비 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck면세 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck과세 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck영세 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents bt도움말 As System.Windows.Forms.Button
+    Friend WithEvents ck오늘 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck부가0아님 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck한건소계표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck수량플러스 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck제조전표부품표시 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck수신처검색 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck발신처검색 As System.Windows.Forms.CheckBox
+    Friend WithEvents cb양식 As System.Windows.Forms.ComboBox
+    Friend WithEvents bt전년 As System.Windows.Forms.Button
+    Friend WithEvents bt금년 As System.Windows.Forms.Button
+    Friend WithEvents bt금주 As System.Windows.Forms.Button
+    Friend WithEvents bt전월 As System.Windows.Forms.Button
+End Class

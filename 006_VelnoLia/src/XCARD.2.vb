@@ -1,0 +1,4 @@
+Partial Public Class XCARD
+    Inherits System.Windows.Forms.Form
+
+End Class

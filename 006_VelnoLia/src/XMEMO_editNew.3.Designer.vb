@@ -1,0 +1,51 @@
+Partial Class XMEMO_editNew
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctm본문_공개사용자지정선택 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_공개사용자지정선택 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm본문_알림음 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_알림음 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_본문게시자2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_공개사용자표시2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_직전덧글삭제2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ctm본문_본문게시자2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm본문_공개사용자표시2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm본문_도움말 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm응답시간 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm응답시간1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm응답시간2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm본문_기본음 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm본문_조용히 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm본문_소리파일지정 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_기본음 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_조용히 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_소리파일지정 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm본문_대화 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_대화 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm덧글_대화시각표시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pn본문 As System.Windows.Forms.Panel
+    Friend WithEvents pn본문입력부 As System.Windows.Forms.Panel
+    Friend WithEvents tb본문 As System.Windows.Forms.RichTextBox
+    Friend WithEvents pn콘트롤바틈 As System.Windows.Forms.Panel
+    Friend WithEvents bt덧글보기 As System.Windows.Forms.Button
+    Friend WithEvents pb사진보기 As System.Windows.Forms.PictureBox
+    Friend WithEvents pn콘트롤탑 As System.Windows.Forms.Panel
+    Friend WithEvents bt대화 As System.Windows.Forms.Button
+    Friend WithEvents bt본문추가 As System.Windows.Forms.Button
+    Friend WithEvents bt본문삭제 As System.Windows.Forms.Button
+    Friend WithEvents bt본문사진올리기 As System.Windows.Forms.Button
+    Friend WithEvents TrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents ck팝업 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt본문저장 As System.Windows.Forms.Button
+    Friend WithEvents ck공개 As System.Windows.Forms.CheckBox
+    Friend WithEvents lb본문_종료 As System.Windows.Forms.Label
+    Friend WithEvents lb덧글_종료 As System.Windows.Forms.Label
+    Friend WithEvents ctm직전덧글읽은사용자 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctm직전덧글읽은사용자2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fp As FarPoint.Win.Spread.FpSpread
+End Class

@@ -1,0 +1,435 @@
+Imports System.Data.OleDb
+Imports System.Threading
+Imports System.IO
+
+Partial Public Class XMEMO_editNew
+    Inherits System.Windows.Forms.Form
+
+    Dim auct As Boolean '화면로딩(첫글씨쓰기가아니라 첫글로딩될때) 
+    Dim aucu As Boolean '그룹메시지 혹은 답글인경우, 전체 읽으나 안읽으나 상관없이 보이기위해서
+    Dim aucv As Boolean '답글강제표시(첫글은 사용자별로 따로 보이지만, 답글은 전체보이도록)
+    Dim aucw As Boolean '수정된 주요사연의 종료후 답글
+    Dim aucx As Boolean '공개-비공개
+
+    Dim aucz As Boolean '글씨쓰고 바로전송된경우 *미독리스트 최신화 용
+
+    Dim auda As Boolean  '오디오재생 용
+    Dim audb As Boolean  '오디오재생 용
+    Dim audd As Boolean  '새로고침 시. 최근본문을 열은경우 포커스는 최근본문으로 하지않기위해.
+
+    Dim aude As Boolean '최근본문보다 최근 답글이 달렸거나 첨부사진을 올린경우. 포커스 최근본문로 
+
+    Dim audi As String '보내는사람
+    Dim audj As Byte() '사진이진데이타 최초로딩:내가변경한경우에만
+    Dim audk As Byte() '사진이진데이타 로딩 및 새로고침,: 사진변경체크용
+
+
+    ''' <summary>
+    ''' Highest row key seen so far in the reply listing. Any row above it counts as newly arrived;
+    ''' when auei is set, that row may trigger a body or attachment reload in aufn.
+    ''' </summary>
+    Dim audp As Integer
+
+    Dim audq As DataTable '최초열기로딩 .
+
+    Dim audr As String
+    ''' <summary>
+    ''' audu holds the reply text from the last refresh and audv holds the full listing text. aufn
+    ''' compares the new strings against both to decide whether anything changed.
+    ''' </summary>
+    Dim audu As String
+    Dim audv As String
+
+    Dim audw As String '답글이 있는경우 최신답글txt
+
+    Dim audx As String
+
+
+    Dim audy As DataTable '첨부리스트(사진)
+    ''' <summary>
+    ''' Rows from the most recent aufn query, replaced on every refresh.
+    ''' </summary>
+    Dim audz As DataTable
+
+    Dim auea As String '본문 게시글 아이디 
+    Dim aueb As String '본문 게시글 IP번호
+    Dim auec As Integer '본문 게시글 순번
+    Dim aued As String '전체답변 문자
+    Dim auee As String '전체답변 보낸사람
+    Dim auef As String '전체답변 시간
+
+
+    ''' <summary>
+    ''' When true, aufn reacts to newly arrived rows by reloading the body or attachments and by
+    ''' raising alert flags; when false, new rows only move the high-water mark.
+    ''' </summary>
+    Dim auei As Boolean
+    ''' <summary>
+    ''' Busy flag for aufn. The timer sets it before starting a thread and skips ticks while it is
+    ''' set. aufn clears it on every exit path so later ticks can run again.
+    ''' </summary>
+    Dim auel As Boolean
+    ''' <summary>
+    ''' Thread started by each timer tick to run aujp.
+    ''' </summary>
+    Dim auen As Thread  'thread
+
+    ''' <summary>
+    ''' Loads the memo row for autokey into audq and fills the caption, menu texts, option
+    ''' checkboxes, body and photo. Only the first row is used. With applyOption False, as in aufn's
+    ''' body reload, the option string is not passed to aufg, so options already on screen stay as
+    ''' they are.
+    ''' </summary>
+    Private Sub aufj(ByVal applyOption As Boolean)
+        Dim adapter As OleDbDataAdapter
+        Dim conn As New OleDbConnection(config.ConnStr)
+        Dim sText, sOption As String
+        Dim sWriter As String = ""
+        sOption = ""
+        Dim sRtf As String
+        Dim sql As String = "" & autokey
+        adapter = New OleDbDataAdapter(sql, conn)
+        audq = New DataTable
+        Try
+            adapter.Fill(audq)
+        Catch ex As Exception
+            ' On a query error the form is left untouched and the error is only reported.
+            util.F에러리포트("" & ex.Message, "", False)
+            Return
+        End Try
+        If audq.Rows.Count > 0 Then
+            Dim row As DataRow = audq.Rows(0)
+            sWriter = CStr(row(""))
+            sText = CStr(row(""))
+            sRtf = util.NullToStr(row(""))
+            audr = CStr(row(""))
+            p선택된사용자 = util.NullToStr(row(""))
+            audi = CStr(row(""))
+            ' Characters 1-10 of the column are converted by util.CTOD and passed to util.YOIL.
+            ' Characters 12-16 of the same column are placed before them in the caption.
+            Me.Text = sWriter & "" & util.SUBS(CStr(row("")), 12, 5) & "" & util.SUBS(CStr(row("")), 1, 10) & "" & util.YOIL(util.CTOD(util.SUBS(CStr(row("")), 1, 10)), False) & ""
+            ctm덧글_본문게시자.Text = sWriter & ""
+            ctm덧글_본문게시자2.Text = util.SUBS(CStr(row("")), 1, 10) & "" & util.YOIL(util.CTOD(util.SUBS(CStr(row("")), 1, 10)), False) & "" & util.SUBS(CStr(row("")), 12, 5)
+            sOption = CStr(row(""))
+            ' Character 1 of the option string sets the public checkbox. aucx keeps that loaded
+            ' state, and red marks it checked.
+            ck공개.Checked = util.BooIF(util.SUBS(sOption, 1, 1) = "", True, False)
+            aucx = ck공개.Checked
+            If ck공개.Checked Then
+                ck공개.ForeColor = Color.Red
+            Else
+                ck공개.ForeColor = Color.Black
+            End If
+            ' Character 65 of the same option string sets the popup checkbox.
+            ck팝업.Checked = util.BooIF(util.SUBS(sOption, 65, 1) = "", True, False)
+            If applyOption Then
+                aufg(sOption, True)
+            End If
+            ' The first five characters of the stored rich text decide whether it is loaded as
+            ' RTF. Otherwise the plain text column is shown.
+            If util.drLEFT(sRtf, 5) = "" Then
+                tb본문.Rtf = sRtf
+            Else
+                tb본문.Text = sText
+            End If
+            Try
+                ' A column that cannot be cast to Byte(), such as DBNull, lands in the Catch. Both
+                ' photo buffers are then cleared, so aufl shows nothing and aufk returns at once.
+                audj = CType(row(""), Byte())
+                auht()
+            Catch ex As Exception
+                audj = Nothing
+                audk = Nothing
+            End Try
+            aufl()
+            audx = Text
+            row = Nothing
+        Else
+            ' With no row, autokey drops to 0, which stops refreshes. Options then come from
+            ' util.cfgRead rather than from the memo.
+            autokey = 0
+            tb본문.Text = ""
+            aufg(util.cfgRead("", "", ""), False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Checks that the photo bytes decode as an image, writes them to a file under config.XDIR
+    ''' named after autokey, then launches that file through the shell. If decoding or writing
+    ''' fails, a message box is shown and nothing is launched.
+    ''' </summary>
+    Private Sub aufk()
+        If audj Is Nothing Then
+            Return
+        End If
+        Dim sFile As String
+        Dim img As Image = Nothing
+        Dim proc As Process
+        Try
+            Using ms As New MemoryStream(audj, 0, audj.Length)
+                ms.Write(audj, 0, audj.Length)
+                img = Image.FromStream(ms, True)
+            End Using
+            sFile = config.XDIR & "" & autokey & ""
+            File.WriteAllBytes(sFile, audj)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return
+        End Try
+        ' When the pin menu item is checked, XMEMO.F창최소화(False) is called before the viewer
+        ' starts.
+        If ctm화면고정.Checked Then
+            XMEMO.F창최소화(False)
+        End If
+        proc = New Process
+        proc.StartInfo.UseShellExecute = True
+        proc.StartInfo.FileName = ""
+        proc.StartInfo.Arguments = Environment.SystemDirectory & "" & sFile
+        proc.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Image.FromStream needs its stream to stay open for the life of the image, so the stream is
+    ''' not disposed here.
+    ''' </summary>
+    Private Sub aufl()
+        If audj IsNot Nothing Then
+            Dim ms As New MemoryStream(audj)
+            pb사진보기.Image = Image.FromStream(ms)
+        End If
+    End Sub
+
+    Private Sub aufm(ByVal sender As Object, ByVal e As EventArgs) Handles pb사진보기.Click
+        aufk()
+    End Sub
+
+    ''' <summary>
+    ''' Refreshes the reply listing. It queries rows for autokey, records the read on the same open
+    ''' connection, and walks the rows to build reader, reply and full-listing strings. These are
+    ''' compared with the snapshots in audu and audv to decide on reloads, alert flags, the button
+    ''' caption and the form caption.
+    ''' </summary>
+    Private Sub aufn(ByVal bRefresh As Boolean)
+        Dim nReply As Integer
+        Dim bAlerted, bChanged, bReloadAttach, bReloadBody, bNewReply, bNoAlert, bFlag As Boolean
+        If autokey = 0 Then
+            auel = False
+            Return
+        End If
+        auel = True
+        Dim adapter As OleDbDataAdapter
+        Dim conn As New OleDbConnection(config.ConnStr)
+        Dim sReaders, sPopup As String
+        Dim i As Integer
+        Dim bMine As Boolean
+        Dim sPrevCaption, sDate, sAll, sReplies, sIP, sTo, sql As String
+        Dim sNew As String
+        sql = "" & autokey & "" & autokey & ""
+        adapter = New OleDbDataAdapter(sql, conn)
+        audz = New DataTable
+        Try
+            conn.Open()
+            adapter.Fill(audz)
+            ' The read record shares the Try block, so if it fails the refresh stops and auel is
+            ' cleared.
+            XMEMO.F읽음기록(aucu, conn, autokey)
+        Catch ex As Exception
+            conn.Close()
+            util.F에러리포트("" & ex.Message, "", False)
+            auel = False
+            Return
+        Finally
+            conn.Close()
+        End Try
+        ' Per-pass values are reset so that nothing from an earlier refresh carries into this one.
+        sTo = ""
+        sIP = ""
+        sAll = ""
+        sReplies = ""
+        auea = ""
+        aueb = ""
+        auec = 0
+        aued = ""
+        auee = ""
+        auef = ""
+        audw = ""
+        sDate = ""
+        sReaders = ""
+        sPopup = ""
+        audy.Clear()
+        For i = 0 To audz.Rows.Count - 1
+            Dim row As DataRow = audz.Rows(i)
+            sTo = util.NullToStr(row(""))
+            sIP = util.NullToStr(row(""))
+            XMEMO.F읽은사람(CStr(row("")), sIP, sReaders)
+            ' A row is the memo's own entry when its key equals autokey and its recipient field is
+            ' empty or contains the current user's id. Such rows are not counted as replies.
+            If row("") = autokey AndAlso (sTo = "" Or util.drAT("" & config.xID & "", sTo, False) > 0) Then
+                bMine = True
+            Else
+                ' A date header is added through auiq only when the first ten characters differ
+                ' from the previous row, so there is one header per day. The date also goes into
+                ' sAll, so regrouping counts as a change.
+                If sDate <> util.drLEFT(CStr(row("")), 10) Then
+                    sDate = util.drLEFT(CStr(row("")), 10)
+                    auiq(audz.Rows(i), "", sDate & "" & util.YOIL(util.CTOD(sDate), False) & "", sReaders)
+                    sAll &= sDate
+                End If
+                nReply += 1
+                aued = CStr(row(""))
+                auee = CStr(row(""))
+                sAll &= row("") & row("") & row("") & sReaders
+                sReplies &= row("") & row("") & row("")
+                auiq(audz.Rows(i), "", CStr(row("")), sReaders)
+                ' A reply from the current user stores its values in auea, aueb and auec. Any
+                ' other reply updates the popup label, but only when the text differs.
+                If row("") = config.xID Then
+                    auea = util.STRT(CStr(row("")), "", "")
+                    aueb = sIP
+                    auec = CInt(row(""))
+                Else
+                    sPopup = "" & row("") & "" & row("")
+                    If sPopup <> lb팝업메시지.Text Then
+                        lb팝업메시지.Text = sPopup
+                    End If
+                    ' A notice counts only if its key is above config.svID최근긴급메모. Raising that
+                    ' saved key keeps the same notice from being picked up again on later
+                    ' refreshes.
+                    If row("") > config.svID최근긴급메모 AndAlso util.drLEFT(CStr(row("")), 1) = "" Then
+                        auef = "" & row("") & "" & row("")
+                        config.svID최근긴급메모 = CInt(row(""))
+                    End If
+                End If
+            End If
+            ' High-water mark example: with audp at 40 and rows 41 and 42 arriving, audp ends at
+            ' 42. Each of those rows has its first six characters checked for a reload.
+            If row("") > audp Then
+                audp = CInt(row(""))
+                If auei Then
+                    Dim sKind As String = util.drLEFT(CStr(row("")), 6)
+                    If sKind = "" Then
+                        bReloadBody = True
+                    ElseIf sKind = "" Then
+                        bReloadAttach = True
+                    End If
+                End If
+            End If
+            If aued <> "" Then
+                audw = audi & "" & aued & "" & util.SUBS(CStr(row("")), 12, 5) & "" & util.SUBS(CStr(row("")), 1, 10) & "" & util.YOIL(util.CTOD(util.SUBS(CStr(row("")), 1, 10)), False) & ""
+            End If
+            row = Nothing
+        Next
+        ' Reloads run after the loop, so they happen once per pass even when several rows ask for
+        ' one.
+        If bReloadBody Then
+            aufj(False)
+            audd = True
+        End If
+        If bReloadAttach Then
+            augg()
+        End If
+        ' Only the tail past the old reply text is searched. For example, if audu is 30 characters
+        ' and sReplies is 45, the last 15 are checked.
+        If sReplies <> audu AndAlso auef <> "" Then
+            sNew = util.drRIGHT(sReplies, sReplies.Length - audu.Length)
+            If util.drAT("", sNew, False) > 0 Then
+                aucw = True
+            End If
+        End If
+        ' bNoAlert is read after auix. auda is set only when the last reply comes from someone
+        ' else and the reply text itself changed.
+        If Not (sReplies = audu) Or Not (sAll = audv) Then
+            auix(bNoAlert, bFlag)
+            If auei AndAlso Not bNoAlert Then
+                If aued <> config.xID AndAlso sReplies <> audu Then
+                    auda = True
+                End If
+                audb = True
+                bAlerted = True
+            End If
+        End If
+        ' A reply change updates both snapshots, while a listing-only change updates audv alone. A
+        ' listing with one row or none counts as changed on every pass.
+        If sReplies <> audu Then
+            bNewReply = True
+            bChanged = True
+            audu = sReplies
+            audv = sAll
+        ElseIf sAll <> audv Then
+            bChanged = True
+            audv = sAll
+        ElseIf audz.Rows.Count <= 1 Then
+            bChanged = True
+        End If
+        ' Changes that raised no alert set aucz and aude instead.
+        If bChanged AndAlso Not bAlerted Then
+            aucz = True
+            aude = True
+        End If
+        sPrevCaption = bt덧글보기.Text
+        If nReply > 0 Then
+            bt덧글보기.Text = "" & nReply
+        Else
+            bt덧글보기.Text = ""
+        End If
+        ' The caption turns red only when the count changed and audd is set. Clicking the button
+        ' restores the body color.
+        If sPrevCaption <> bt덧글보기.Text Then
+            If audd Then
+                bt덧글보기.ForeColor = Color.Red
+            End If
+            sPrevCaption = bt덧글보기.Text
+        End If
+        ' During the first load, a new reply only sets flags. After that, focus moves to tb발신문자,
+        ' and the flags are skipped when aucu is set.
+        If auct Then
+            If bNewReply Then
+                audd = True
+                aucv = True
+            End If
+        ElseIf bNewReply Then
+            If Not aucu Then
+                audd = True
+                aucv = True
+            End If
+            tb발신문자.Focus()
+        End If
+        ' The caption is replaced with audw only after the first load, and only when a reply
+        ' exists.
+        If bNewReply And Not auct And Not (audw = "") Then
+            Text = audw
+        End If
+        auel = False
+    End Sub
+
+    ''' <summary>
+    ''' The menu item runs the same handler as the reply button.
+    ''' </summary>
+    Private Sub aufo(ByVal sender As Object, ByVal e As EventArgs) Handles ctm대화창보기.Click
+        aufp(sender, e)
+    End Sub
+
+    Private Sub aufp(ByVal sender As Object, ByVal e As EventArgs) Handles bt덧글보기.Click
+        If autokey = 0 Then
+            Return
+        End If
+        bt덧글보기.ForeColor = tb본문.ForeColor
+        aufi()
+    End Sub
+
+    ''' <summary>
+    ''' Ticks are skipped in config.x절전모드. auel is set before the thread starts, so a quick next
+    ''' tick already sees the refresh as busy. aujp receives True.
+    ''' </summary>
+    Private Sub aufq(ByVal sender As Object, ByVal e As EventArgs) Handles tm덧글갱신.Tick
+        If config.x절전모드 Then
+            Return
+        End If
+        If autokey > 0 AndAlso Not auel Then
+            auel = True
+            auen = New Thread(AddressOf aujp)
+            auen.Start(True)
+        End If
+    End Sub
+
+End Class

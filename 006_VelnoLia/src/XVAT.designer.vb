@@ -1,0 +1,54 @@
+Partial Public Class XVAT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctm복사쓰기 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm복사읽기 As System.Windows.Forms.MenuItem
+    Friend WithEvents bt공급자등록 As System.Windows.Forms.Button
+    Friend WithEvents bt도움말 As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents bt전자계산서 As System.Windows.Forms.Button
+    Friend WithEvents ctm공급자전자계산서 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm공급받는자전자계산서 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm전자계산서상세내역 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents ck수금액기준 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck유효건 As System.Windows.Forms.CheckBox
+    Friend WithEvents rdtab전자계산서 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdtab종이계산서 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdtab전체 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents cb부서담당호출 As System.Windows.Forms.ComboBox
+    Friend WithEvents bt국세청전송 As System.Windows.Forms.Button
+    Friend WithEvents bt수정사유일 As System.Windows.Forms.Button
+    Friend WithEvents dt수정사유 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents bt수정사유등록 As System.Windows.Forms.Button
+    Friend WithEvents ck전자신고예정포함 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt승인취소 As System.Windows.Forms.Button
+    Friend WithEvents bt기타 As System.Windows.Forms.Button
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm인증서업로드 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm외부계산서지정 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm외부계산서취소 As System.Windows.Forms.MenuItem
+    Friend WithEvents rdtab외부전자계산서 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctm홈텍스업로드용엑셀저장 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm구분선 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm홈텍스저장된엑셀을불러오기 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm폭양식디폴트 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm복수공급자선택 As System.Windows.Forms.MenuItem
+    Friend WithEvents bt신고마감 As System.Windows.Forms.Button
+    Friend WithEvents ctm송신요금확인 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm1건1장 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm2건1장 As System.Windows.Forms.MenuItem
+    Friend WithEvents ck최근설정기억 As System.Windows.Forms.CheckBox
+    Friend WithEvents bt저장후전자발행 As System.Windows.Forms.Button
+    Friend WithEvents bt저장후종이인쇄 As System.Windows.Forms.Button
+    Friend WithEvents ctm목록인쇄 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm조회선택계산서 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctm추가선택계산서복사 As System.Windows.Forms.MenuItem
+    Friend WithEvents rdtab무효계산서 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdtab전자미전송 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdtab국세청제출 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctm국세청전송방법설정 As System.Windows.Forms.MenuItem
+    Friend WithEvents lb국세청전송방법 As System.Windows.Forms.Label
+End Class

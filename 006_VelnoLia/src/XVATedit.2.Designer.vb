@@ -1,0 +1,4 @@
+Partial Class XVATedit
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Tio전표찾기
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class fmDalteVelMain
+    Inherits ucMain
+
+    Friend WithEvents lb반품_제목 As System.Windows.Forms.Label
+    Friend WithEvents lb판매_제목 As System.Windows.Forms.Label
+    Friend WithEvents UcPanelTitleH1 As VelnoLia.ucPanelTitleH
+    Friend WithEvents btExit As VelnoLia.crystalButton
+    Friend WithEvents btMinimize As VelnoLia.crystalButton
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents btnFindItem As VelnoLia.crystalButton
+    Friend WithEvents btnFindGurae As VelnoLia.crystalButton
+    Friend WithEvents btPanmeList As VelnoLia.crystalButton
+    Friend WithEvents btBanpum As VelnoLia.crystalButton
+    Friend WithEvents btDown As VelnoLia.crystalButton
+    Friend WithEvents btUp As VelnoLia.crystalButton
+    Friend WithEvents bt지움 As VelnoLia.crystalButton
+    Friend WithEvents bt감소Ea As VelnoLia.crystalButton
+    Friend WithEvents bt증가Ea As VelnoLia.crystalButton
+    Friend WithEvents btPayCard As VelnoLia.crystalButton
+    Friend WithEvents btDrawer As VelnoLia.crystalButton
+    Friend WithEvents btPayEtc As VelnoLia.crystalButton
+    Friend WithEvents bt할인Per As VelnoLia.crystalButton
+    Friend WithEvents bt단가 As VelnoLia.crystalButton
+    Friend WithEvents bt할인Gum As VelnoLia.crystalButton
+    Friend WithEvents btWait As VelnoLia.crystalButton
+    Friend WithEvents btCls As VelnoLia.crystalButton
+    Friend WithEvents btnFind As VelnoLia.crystalButton
+    Friend WithEvents btBS As VelnoLia.crystalButton
+    Friend WithEvents bt0 As VelnoLia.crystalButton
+    Friend WithEvents bt1 As VelnoLia.crystalButton
+    Friend WithEvents bt2 As VelnoLia.crystalButton
+    Friend WithEvents bt3 As VelnoLia.crystalButton
+    Friend WithEvents bt4 As VelnoLia.crystalButton
+    Friend WithEvents bt5 As VelnoLia.crystalButton
+    Friend WithEvents bt6 As VelnoLia.crystalButton
+    Friend WithEvents bt1000 As VelnoLia.crystalButton
+    Friend WithEvents bt7 As VelnoLia.crystalButton
+    Friend WithEvents bt8 As VelnoLia.crystalButton
+    Friend WithEvents bt9 As VelnoLia.crystalButton
+    Friend WithEvents bt100 As VelnoLia.crystalButton
+    Friend WithEvents btnPayCash As VelnoLia.crystalButton
+    Friend WithEvents UcPanelTitleV3 As VelnoLia.ucPanelTitleV
+    Friend WithEvents PnButtons As System.Windows.Forms.Panel
+    Friend WithEvents pnItemButtons As System.Windows.Forms.Panel
+    Friend WithEvents pnDgvList As System.Windows.Forms.Panel
+    Friend WithEvents pnumGuraeInfo As System.Windows.Forms.Panel
+    Friend WithEvents pnumPanmeInfo As System.Windows.Forms.Panel
+    Friend WithEvents lblSumEa As System.Windows.Forms.Label
+    Friend WithEvents lblSumGum As System.Windows.Forms.Label
+    Friend WithEvents lb총계_제목 As System.Windows.Forms.Label
+    Friend WithEvents btnEnter As VelnoLia.crystalButton
+    Friend WithEvents pnbtUmNum As System.Windows.Forms.Panel
+End Class

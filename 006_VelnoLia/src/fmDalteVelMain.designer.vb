@@ -1,0 +1,55 @@
+Partial Public Class fmDalteVelMain
+    Inherits VelnoLia.ucMain
+
+    Friend WithEvents UcPanelTitleV1 As VelnoLia.ucPanelTitleV
+    Friend WithEvents UcPanelTitleV2 As VelnoLia.ucPanelTitleV
+    Friend WithEvents pnInput As VelnoLia.ucPanelTitleH
+    Friend WithEvents dgvJunpo As VelnoLia.ucDatagridviewL
+    Friend WithEvents btItem15 As VelnoLia.crystalButton
+    Friend WithEvents btItem12 As VelnoLia.crystalButton
+    Friend WithEvents btItem09 As VelnoLia.crystalButton
+    Friend WithEvents btItem14 As VelnoLia.crystalButton
+    Friend WithEvents btItem11 As VelnoLia.crystalButton
+    Friend WithEvents btItem08 As VelnoLia.crystalButton
+    Friend WithEvents btItem13 As VelnoLia.crystalButton
+    Friend WithEvents btItem10 As VelnoLia.crystalButton
+    Friend WithEvents btItem07 As VelnoLia.crystalButton
+    Friend WithEvents btItem06 As VelnoLia.crystalButton
+    Friend WithEvents btItem05 As VelnoLia.crystalButton
+    Friend WithEvents btItem04 As VelnoLia.crystalButton
+    Friend WithEvents btItem03 As VelnoLia.crystalButton
+    Friend WithEvents btItem02 As VelnoLia.crystalButton
+    Friend WithEvents btItem01 As VelnoLia.crystalButton
+    Friend WithEvents lblPart As System.Windows.Forms.Label
+    Friend WithEvents lblItemPage As System.Windows.Forms.Label
+    Friend WithEvents btItemPrev품목이전 As VelnoLia.crystalButton
+    Friend WithEvents btItemNext품목다음 As VelnoLia.crystalButton
+    Friend WithEvents btPart06 As VelnoLia.crystalButton
+    Friend WithEvents btPart05 As VelnoLia.crystalButton
+    Friend WithEvents btpart04 As VelnoLia.crystalButton
+    Friend WithEvents btpart03 As VelnoLia.crystalButton
+    Friend WithEvents btPart02 As VelnoLia.crystalButton
+    Friend WithEvents btPart01 As VelnoLia.crystalButton
+    Friend WithEvents lblPartPage As System.Windows.Forms.Label
+    Friend WithEvents btPartNext대분류다음 As VelnoLia.crystalButton
+    Friend WithEvents btPartPrev대분류이전 As VelnoLia.crystalButton
+    Friend WithEvents UcPanelTitleH4 As VelnoLia.ucPanelTitleH
+    Friend WithEvents UcPanelTitleV4 As VelnoLia.ucPanelTitleV
+    Friend WithEvents lblNowDate As System.Windows.Forms.Label
+    Friend WithEvents lblPosName As System.Windows.Forms.Label
+    Friend WithEvents btMode As VelnoLia.crystalButton
+    Friend WithEvents lb합계메인 As System.Windows.Forms.Label
+    Friend WithEvents lblDcGum As System.Windows.Forms.Label
+    Friend WithEvents lblBanpumGum As System.Windows.Forms.Label
+    Friend WithEvents lblBanpumEa As System.Windows.Forms.Label
+    Friend WithEvents lblPanmeGum As System.Windows.Forms.Label
+    Friend WithEvents lblPanmeEa As System.Windows.Forms.Label
+    Friend WithEvents lblTitlePosName As System.Windows.Forms.Label
+    Friend WithEvents lblCompany As System.Windows.Forms.Label
+    Friend WithEvents lblNowTime As System.Windows.Forms.Label
+    Friend WithEvents tbItem As System.Windows.Forms.TextBox
+    Friend WithEvents lblGJuso As System.Windows.Forms.Label
+    Friend WithEvents lblGTel As System.Windows.Forms.Label
+    Friend WithEvents lbl고객상호 As System.Windows.Forms.Label
+    Friend WithEvents lb할인_제목 As System.Windows.Forms.Label
+End Class

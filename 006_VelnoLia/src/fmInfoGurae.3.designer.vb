@@ -1,0 +1,4 @@
+Partial Public Class fmInfoGurae
+    Inherits VelnoLia.fmInfo
+
+End Class

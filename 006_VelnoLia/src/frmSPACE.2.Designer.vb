@@ -1,0 +1,4 @@
+Partial Class frmSPACE
+    Inherits System.Windows.Forms.Form
+
+End Class

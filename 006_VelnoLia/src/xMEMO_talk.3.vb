@@ -1,0 +1,323 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.IO
+Imports System.Windows.Forms
+Imports VelnoLia.util
+Imports Excel = Microsoft.Office.Interop.Excel
+Imports System.Threading
+Imports System.Security.Cryptography
+Imports FarPoint.Win
+Imports FarPoint.Win.Spread.CellType
+Imports FarPoint.Win.Spread
+
+
+Partial Public Class xMEMO_talk
+	Inherits System.Windows.Forms.Form
+
+	'=============================================================================================================
+	'=============================================================================================================
+	'=============================================================================================================
+	Private Sub xM덧글_talk로드(ByVal 이번새로고침에처리 As Boolean)
+		auoe = True
+		Dim conn As New OleDb.OleDbConnection(config.ConnStr)
+		'***************************************************************************************************
+		Dim cmdtext As String = "select * from TBLMemo_talk where groupkey=" & autokey & "" & autokey & " order by pdate" : Dim Ad As New OleDb.OleDbDataAdapter(cmdtext, conn)
+		aunt = New DataTable
+		Try
+			' Read records are written on the same open connection before the Finally block closes
+			' it.
+			conn.Open() : Ad.Fill(aunt)
+			'----------------------------------------------------------------------------------------------------
+			XMEMO.F읽음기록(aumq, conn, autokey)
+			'----------------------------------------------------------------------------------------------------
+		Catch ex As Exception
+			F에러리포트("xM덧_talk로드 들어가기(789789) " & ex.Message, "", False)
+			' Clearing the busy flag on failure lets the next tick retry the load.
+			auoe = False
+			Exit Sub
+		Finally : conn.Close()
+		End Try
+		'-----------------------------------------------------------------------------------------------------------
+
+		Dim 스크롤대기 As Boolean : Dim 화면변경 As Boolean : Dim 둘째명령 As Boolean : Dim 첫째명령 As Boolean
+		Dim 새글있음 As Boolean : Dim 참여중 As Boolean : Dim 최하단보는중 As Boolean : Dim 스크롤위치 As Boolean
+
+		Dim 수신자목록 As String = "" : Dim 읽은사람 As String = "" : Dim 앞단전체문자들 As String = "" : Dim 앞단전체메모 As String = ""
+		aunu = "" : aunv = "" : aunw = 0 : aunx = "" : auny = "" : aunz = "" : aunq = ""
+		Dim 전건일자 As String = "" : Dim 읽은사람표시 As String = "" : Dim 팝업문자 As String = ""
+		auns.Clear()
+		For i As Integer = 0 To aunt.Rows.Count - 1
+			With aunt.Rows(i)
+				수신자목록 = NullToStr(.Item(""))
+				읽은사람 = NullToStr(.Item(""))
+				XMEMO.F읽은사람(CStr(.Item("")), 읽은사람, 읽은사람표시)
+				' A row matching autokey whose recipient list is empty or contains the user's ID
+				' marks the user as taking part. Such a row is never drawn.
+				If .Item("") = autokey AndAlso (수신자목록 = "" Or drAT("" & config.xID & "", 수신자목록, False) > 0) Then
+					참여중 = True
+				Else
+					' A date header is added only when the row's first 10 characters differ from
+					' the previous drawn row, so two posts on the same day share one header.
+					If 전건일자 <> drLEFT(CStr(.Item("")), 10) Then
+						전건일자 = drLEFT(CStr(.Item("")), 10)
+						auqn(aunt.Rows(i), "", 전건일자 & "" & YOIL(CTOD(전건일자), False) & "", 읽은사람표시)
+						앞단전체문자들 &= 전건일자
+					End If
+					' After the loop, aunx and auny hold the newest drawn post's values.
+					aunx = CStr(.Item(""))
+					auny = CStr(.Item(""))
+					앞단전체문자들 &= .Item("") & .Item("") & .Item("") & 읽은사람표시
+					앞단전체메모 &= .Item("") & .Item("") & .Item("")
+					auqn(aunt.Rows(i), "", CStr(.Item("")), 읽은사람표시)
+					' The user's own post stores its values for later use. Another user's post
+					' updates the popup label and may raise an urgent notice.
+					If .Item("") = config.xID Then
+						aunu = STRT(CStr(.Item("")), "", "")
+						aunv = 읽은사람
+						aunw = CInt(.Item(""))
+					Else
+						팝업문자 = "" & .Item("") & "" & .Item("")
+						' Comparing first avoids reassigning the label text on every refresh.
+						If 팝업문자 <> lb팝업메시지.Text Then
+							lb팝업메시지.Text = 팝업문자
+						End If
+						' The notice is taken only when the row's number exceeds
+						' config.svID최근긴급메모, which is then raised, so each notice is reported once
+						' across loads.
+						If .Item("") > config.svID최근긴급메모 AndAlso drLEFT(CStr(.Item("")), 1) = "" Then
+							aunz = "" & .Item("") & "" & .Item("")
+							config.svID최근긴급메모 = CInt(.Item(""))
+						End If
+					End If
+				End If
+				If .Item("") > auni Then
+					auni = CInt(.Item(""))
+					If auoc Then
+						' The first six characters are compared against two command prefixes.
+						Dim 명령 As String = drLEFT(CStr(.Item("")), 6)
+						If 명령 = "" Then
+							첫째명령 = True
+						ElseIf 명령 = "" Then
+							둘째명령 = True
+						End If
+					End If
+				End If
+				If aunx <> "" Then
+					aunq = aund & "" & aunx & "" & SUBS(CStr(.Item("")), 12, 5) & "" & SUBS(CStr(.Item("")), 1, 10) & "" & YOIL(CTOD(SUBS(CStr(.Item("")), 1, 10)), False) & ""
+				End If
+			End With
+		Next
+		'***************************************************************************************************
+		If 첫째명령 Then
+			aupa(False)
+			aumy = True
+		End If
+		If 둘째명령 Then
+			aupy()
+		End If
+		' When the user no longer takes part, aumw makes the one-second timer close the form, and
+		' nothing else is flagged.
+		If Not 참여중 Then
+			aumw = True
+			Exit Sub
+		End If
+		If 앞단전체메모 <> auno AndAlso aunz <> "" Then
+			' The tail beyond the old length is the text appended since the last load. For
+			' example, old 120 characters and new 150 give the last 30.
+			Dim 추가메모 As String = drRIGHT(앞단전체메모, 앞단전체메모.Length - auno.Length)
+			If drAT("", 추가메모, False) > 0 Then
+				aums = True
+			End If
+		End If
+		If 앞단전체메모 <> auno Or 앞단전체문자들 <> aunp Then
+			' When the view is not at the bottom, scrolling is deferred so the reader's position
+			' is kept.
+			auqs(최하단보는중, 스크롤위치)
+			If auoc AndAlso Not 최하단보는중 Then
+				If aunx <> config.xID AndAlso 앞단전체메모 <> auno Then
+					aumt = True
+				End If
+				aumu = True
+				스크롤대기 = True
+			End If
+		End If
+		If 앞단전체메모 <> auno Then
+			새글있음 = True
+			화면변경 = True
+			auno = 앞단전체메모
+			aunp = 앞단전체문자들
+		ElseIf 앞단전체문자들 <> aunp Then
+			화면변경 = True
+			' While scrolling is deferred, aunp is left unchanged so the same change is detected
+			' again on the next load.
+			If Not 스크롤대기 Then
+				aunp = 앞단전체문자들
+			End If
+		ElseIf aunt.Rows.Count <= 1 Then
+			화면변경 = True
+		End If
+		' Redraw flags are raised only when no scroll is pending.
+		If 화면변경 AndAlso Not 스크롤대기 Then
+			aumx = True
+			aumz = True
+		End If
+		If 새글있음 Then
+			' aumq is also passed to F읽음기록. When it is False, new posts set aumy and aumr.
+			If Not aumq Then
+				aumy = True
+				aumr = True
+			End If
+			tb발신문자.Focus()
+		End If
+		If 새글있음 And aunq <> "" Then
+			Text = aunq
+		End If
+		auoe = False
+	End Sub
+	'=============================================================================================================
+	Private Sub 통신타이머_Tick(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles tm덧글갱신.Tick
+		' Refreshing is skipped entirely in power-save mode.
+		If config.x절전모드 Then Exit Sub
+		'***************************************************************************************************
+		If auoe = False Then
+			' The flag is set before the thread starts so a later tick cannot start a second load
+			' while this one runs.
+			auoe = True
+			auog = New Thread(AddressOf xM덧글_talk로드)
+			auog.Start(True)
+			Exit Sub
+		End If
+		'***************************************************************************************************
+	End Sub
+	Private Function F수정(ByVal 수정중글 As String, Optional ByVal bool창닫기처리 As Boolean = True) As Boolean
+		Dim trans As OleDb.OleDbTransaction = Nothing
+		' Unchanged text returns False without touching the database.
+		If 수정중글 = aunn Then Return False
+
+		' When clock sync fails and bool창닫기처리 is False, the post continues using the current
+		' config.x서버시계.
+		If F시계동기화(False, False) = False Then
+			If bool창닫기처리 Then
+				MsgBox("서버와 현재시간 연결이 설정되지 않았습니다." & vbCrLf & _
+					"일단 수정중이던 글은 복사 후 닫겠습니다.", MsgBoxStyle.Information, "안내말씀")
+				Return False
+			End If
+		End If
+		Dim 작성시각 As String = ""
+		작성시각 = DTOC4(config.x서버시계, False) & "" & drLEFT(Format(config.x서버시계, ""), 5)
+		Dim conn As New OleDb.OleDbConnection(config.ConnStr)
+		conn.Open()
+		Dim cmd As OleDb.OleDbCommand = conn.CreateCommand()
+		Dim 사진 As Image = Nothing
+		Dim 작은사진바이트 As Byte()
+		Try
+			' Builds a 77x60 JPEG thumbnail. Any failure, including aung being Nothing, leaves the
+			' thumbnail bytes Nothing and the post still proceeds.
+			Using ms As New MemoryStream(aung, 0, aung.Length)
+				ms.Write(aung, 0, aung.Length)
+				사진 = Image.FromStream(ms, True)
+				사진 = XMEMO.ResizeImage(사진, New Size(77, 60), False)
+			End Using
+			Dim 작은사진스트림 As New MemoryStream
+			사진.Save(작은사진스트림, System.Drawing.Imaging.ImageFormat.Jpeg)
+			작은사진바이트 = 작은사진스트림.GetBuffer()
+		Catch ex As Exception
+			작은사진바이트 = Nothing
+		End Try
+		Try
+			trans = conn.BeginTransaction()
+			cmd.Transaction = trans
+			' OLE DB parameters bind by position, so the order of Add calls must match the
+			' placeholders in the command text.
+			cmd.Parameters.Add("", OleDb.OleDbType.VarChar, 50)
+			cmd.Parameters.Add("", OleDb.OleDbType.VarChar, 50)
+			cmd.Parameters.Add("", OleDb.OleDbType.VarChar, 255)
+			cmd.Parameters.Add("", OleDb.OleDbType.VarChar, 4000)
+			cmd.Parameters.Add("", OleDb.OleDbType.Integer)
+			cmd.Parameters("").Value = config.xID
+			cmd.Parameters("").Value = 작성시각
+			cmd.Parameters("").Value = ""
+			cmd.Parameters("").Value = 수정중글
+			cmd.Parameters("").Value = autokey
+			cmd.CommandText = ""
+			cmd.Parameters.Add("", OleDb.OleDbType.VarBinary)
+			cmd.Parameters("").Value = aung
+			cmd.Parameters.Add("", OleDb.OleDbType.VarBinary)
+			cmd.Parameters("").Value = 작은사진바이트
+			' For this XDB value with no picture, both binary parameters get a one-byte array
+			' instead of Nothing.
+			If config.XDB = "" AndAlso aung Is Nothing Then
+				Dim 빈바이트(0) As Byte
+				빈바이트(0) = CByte("")
+				cmd.Parameters("").Value = 빈바이트
+				cmd.Parameters("").Value = 빈바이트
+			End If
+			cmd.ExecuteNonQuery()
+			trans.Commit()
+			' Reloads synchronously after commit so the new post shows before True is returned.
+			xM덧글_talk로드(False)
+			auna = True
+		Catch ex As Exception
+			' Any error rolls the insert back. A message box appears only when bool창닫기처리 is True.
+			trans.Rollback()
+			If bool창닫기처리 Then
+				MsgBox(ex.Message & "")
+			End If
+			Return False
+		Finally : conn.Close()
+		End Try
+		Return True
+	End Function
+
+	'=============================================================================================================
+	Private Sub tb발신문자_DoubleClick(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles tb발신문자.DoubleClick
+		aumz = True
+	End Sub
+	Private Sub tb발신문자_KeyDown(ByVal 발신인 As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb발신문자.KeyDown
+		' Enter without Shift sends through aupu. Shift+Enter is left to the text box.
+		If e.KeyCode <> Keys.Return Then Exit Sub
+		If e.Shift Then Exit Sub
+		aupu(발신인, e)
+	End Sub
+	'=============================================================================================================
+	Private Sub 배경색설정(ByVal 배경색 As Color)
+		' A stored, non-blank setting overrides the colour argument.
+		Dim 설정값 As String = cfgRead("", "", "")
+		If 설정값.Trim.Length > 0 Then
+			배경색 = F컬러변환(설정값, 배경색)
+		End If
+		fpS.DefaultStyle.BackColor = 배경색
+		fpS.GrayAreaBackColor = 배경색
+		' The focus renderer uses the background colour so the focus outline blends in.
+		fp.FocusRenderer = New SolidFocusIndicatorRenderer(배경색, 0)
+		pn덧글.BackColor = 배경색
+		bt전송.BackColor = 배경색
+	End Sub
+	'=============================================================================================================
+	Private Sub 난화면폰트수정ToolStripMenuItem_Click(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles ctm덧글글씨체.Click
+		Dim 트폰트다이어로그 As New FontDialog
+		' Any result other than Cancel saves the font string and flags a redraw.
+		If 트폰트다이어로그.ShowDialog <> DialogResult.Cancel Then
+			cfg("", F폰트문자열생성(트폰트다이어로그.Font))
+			aumx = True
+		End If
+	End Sub
+	'=============================================================================================================
+	Private Sub tm1Sec창닫기_Tick(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles tm1Sec창닫기.Tick
+		If config.x절전모드 Then Exit Sub
+		' The path is cleared after launching so later ticks do not start it again.
+		If auoc AndAlso aunh <> "" Then
+			Process.Start("", aunh)
+			aunh = ""
+		End If
+		If aumw Then
+			Close()
+		End If
+		' Stop then Start restarts the interval from now.
+		tm1Sec창닫기.Stop()
+		tm1Sec창닫기.Start()
+	End Sub
+	'=============================================================================================================
+
+End Class
