@@ -10,7 +10,7 @@ namespace DZACTXLib
     [ComImport()]
     [Guid("0E9D0E4E-7AB8-11D1-9400-00A0248F2EF0")]
     [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
-    public interface Idzactxctrl
+    public partial interface Idzactxctrl
     {
         [DispId(-552)]
         void About();

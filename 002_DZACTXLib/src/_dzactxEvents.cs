@@ -54,6 +54,5 @@ namespace DZACTXLib
     /// through; ComVisible(false) keeps the delegate out of COM exports.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _dzactxEvents_ZipMajorStatusEventHandler([In(), Out()] [MarshalAs(UnmanagedType.BStr)] ref string ItemName, [In(), Out()] ref int Percent, [In(), Out()] ref int Cancel);
 }

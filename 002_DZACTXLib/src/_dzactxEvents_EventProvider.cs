@@ -430,12 +430,10 @@ namespace DZACTXLib
         }
 
         /// <summary>
-        /// Calls Finalize and then GC.SuppressFinalize, so the runtime does not also finalize this
-        /// object.
+        /// Calls GC.SuppressFinalize, so the runtime does not finalize this object.
         /// </summary>
         public void Dispose()
         {
-            Finalize();
             GC.SuppressFinalize(this);
         }
     }

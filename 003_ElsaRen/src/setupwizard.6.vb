@@ -5,8 +5,6 @@ Imports DevExpress.XtraEditors
 Partial Public Class SetupWizard
     Inherits System.Windows.Forms.Form
 
-    Dim c사업번호 As String
-
     ''' <summary>
     ''' Validates the product key against the licence server and records the install. A key with no
     ''' MacAddr is claimed for this PC. A key already on this PC with the same number allows

@@ -36,6 +36,7 @@ Public Class BIWON
     Dim X환경저장 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(128056)
     Dim enWS As String
     Dim frmPrint As frmPRINT '변경   
+    Private Shared sc_SHOW As Form '열려 있는 BIWON
 
     Sub New()
         '    'This call is required by the Windows Form Designer.
@@ -48,12 +49,14 @@ Public Class BIWON
                 Me.Dispose()
             End If
         End If
+        If Not Me.IsDisposed Then sc_SHOW = Me
 
         '    'Add any initialization after the InitializeComponent() call
     End Sub
 
     Private Sub BIWON_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim enWSB As String = ""
+        If sc_SHOW Is Me Then sc_SHOW = Nothing
 
         enWSB = (enWSB & util.StrIF(ck오늘.Checked, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(129166), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(129172)))
         enWSB = (enWSB & util.StrIF(ck과목가나다순.Checked, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(129178), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(129184)))

@@ -220,7 +220,7 @@ Module BarCodeFunctions
         ' The setting is checked before the empty-text test, so on this path the trimmed text goes
         ' to Encode even when it is empty.
         If cfg숫자("샘플_오존수", "ChartBarUnitSize", "") = 1 Then
-            Dim bc1 As Barcode = New Barcode
+            Dim bc1 As BarcodeLib.Barcode = New BarcodeLib.Barcode
 
             ' EncodedValue is read only after Encode has run on this same instance, which is why
             ' the call order matters.
@@ -242,7 +242,7 @@ Module BarCodeFunctions
         Dim pbx As New PictureBox
         iContent = X1 + Xw
         Dim Y2 As Int32 = Y1 + Yh
-        Dim b As Barcode = New Barcode
+        Dim b As BarcodeLib.Barcode = New BarcodeLib.Barcode
         Dim w1 As Int32 = Xw
         Dim h1 As Int32 = Yh
         Dim align As AlignmentPositions = AlignmentPositions.CENTER

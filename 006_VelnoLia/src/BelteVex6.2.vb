@@ -78,7 +78,7 @@ Partial Public Class BelteVex6
 
     Private Sub BelteVex6_Closing( _
         ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' Built position by position: 1 period letter, 2-3 item sort index, 4-5 client sort
         ' index, 6 basis letter, 7 axis, 8 amount or quantity, 9 ranking, 10 codes, 11
@@ -146,7 +146,7 @@ Partial Public Class BelteVex6
     End Sub
 
     Private Sub BelteVex6_Load(ByVal sender As Object, _
-      ByVal e As System.EventArgs)
+      ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim iSUN As Integer
         '초기화()--

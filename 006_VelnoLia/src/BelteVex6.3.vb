@@ -21,7 +21,7 @@ Partial Public Class BelteVex6
 #Region " Form Designer  "
 #End Region
 
-	Private Sub anic()
+	Private Sub 생산계획()
 		'거래처만 있을때 : 거래처번호, 관리처리사명, 품목명, 수량단가금액
 		'거래처에 월과 연도를 한개씩만 추가한후 나머지데이타는 PIVOT TABLE로 처리함.
 		'(거래처번호, 해당년월, 관리처리사명, 품목명, 수량단가금액)의 테이블에서

@@ -6,7 +6,7 @@ Imports dNet.Core.Common.UI
 Partial Public Class BelteVex6
 Inherits System.Windows.Forms.Form
 
-	Private Sub anid()
+	Private Sub 약속납기()
 		Dim i As Integer
 		Dim j As Integer
 		Dim sql As String

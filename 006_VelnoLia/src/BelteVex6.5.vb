@@ -33,7 +33,7 @@ Partial Public Class BelteVex6
     Private SWprint As frmPRINT
     Private nSW16 As String
 
-    Private Sub Prn_Setup()
+    Private Sub 집계중()
         Dim LsJOIN As String
         Dim SqlStr As String
 
@@ -137,7 +137,7 @@ Partial Public Class BelteVex6
 
             If arrDATE.Length = 0 Then
                 Me.Cursor = Cursors.Arrow
-                Call viewSearch(False)
+                Call F화면(False)
                 SIGN("저장된 자료가 없습니다", 2, "알림", True, False, True)
                 Exit Sub
             End If
@@ -192,7 +192,7 @@ Partial Public Class BelteVex6
                     adapter1.Fill(dataSW1)
                 Catch ex As Exception
                     cnnF.Close()
-                    Call viewSearch(False)
+                    Call F화면(False)
                     Me.Cursor = Cursors.Arrow
                     MsgBox(ex.Message)
                     Exit Sub
@@ -318,7 +318,7 @@ Partial Public Class BelteVex6
             If SWprint.fpS.RowCount = 0 Then
                 Me.Cursor = Cursors.Arrow
 
-                Call viewSearch(False)
+                Call F화면(False)
                 SIGN("합산된 자료가 없습니다", 2, "알림", True, False, True)
                 Exit Sub
             End If
@@ -418,7 +418,7 @@ Partial Public Class BelteVex6
             '합산된 행수가 0이면
             If SWprint.fpS.RowCount = 0 Then
                 Me.Cursor = Cursors.Arrow
-                Call viewSearch(False)
+                Call F화면(False)
                 SIGN("합산된 자료가 없습니다", 2, "알림", True, False, True)
                 Exit Sub
             End If

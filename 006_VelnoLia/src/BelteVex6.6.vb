@@ -228,11 +228,11 @@ Partial Public Class BelteVex6
 		Next sdog
 		pr.fpS.RowCount = scol + 1
 		
-		' When no row survives, the screen is reset with P조회막기록력초기화(False) and the permission
+		' When no row survives, the screen is reset with F화면(False) and the permission
 		' message is shown.
 		If pr.fpS.RowCount = 0 Then
 			Me.Cursor = Cursors.Arrow
-			P조회막기록력초기화(False)
+			F화면(False)
 			util.SIGN("현재 권한범위로는 해당자료를 볼수가 없습니다.", 2, , True, False, True)
 			Exit Sub
 		End If
@@ -303,7 +303,7 @@ Partial Public Class BelteVex6
 		Call MainUt.PARTSEL(False)
 	End Sub
 	
-	Private Sub BelteVex6_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+	Private Sub BelteVex6_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim KeyCode As Keys = eventArgs.KeyCode
 		' Escape is marked handled before closing, so the key goes no further.
 		If KeyCode = Keys.Escape Then

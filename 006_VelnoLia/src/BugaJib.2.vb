@@ -96,7 +96,7 @@ Partial Public Class BugaJib
     ''' and a sort flag. For example, card off, e-invoice and slips on, index 2, rd4_6, rd거래코드,
     ''' rd발행분부가세 and rd상호순 give "011022211".
     ''' </summary>
-    Private Sub IR출력_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub IR출력_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim sets As String = ""
         sets &= StrIF(ck카드대장연동.Checked, "1", "0")
         sets &= StrIF(ck전자계산서용.Checked, "1", "0")
@@ -153,7 +153,7 @@ Partial Public Class BugaJib
 
     End Sub
 
-    Private Sub IR출력_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IR출력_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
 
         If cfgFCOLOR = 0 Then
@@ -243,9 +243,9 @@ Partial Public Class BugaJib
 
         rd상호순.Checked = BooIF(SUBS(cfgset, 10, 1) = "1", True, False)
 
-        ' The flag is set before F기간대상설정처리 runs with the restored options.
+        ' The flag is set before the period handler runs with the restored options.
         F초기값모두저장중 = True
-        F기간대상설정처리(sender, e)
+        rd임의_CheckedChanged(sender, e)
 
     End Sub
 

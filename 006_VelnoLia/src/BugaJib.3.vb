@@ -7,7 +7,7 @@ Partial Public Class BugaJib
 #Region " 화면항목 개체 변수 선언 "
     ''' <summary>
     ''' When the button is clicked, the two picked dates are formatted into strings,
-    ''' config.DemoCheck may stop the run, and otherwise bme(True) is called, the checkbox and flag
+    ''' config.DemoCheck may stop the run, and otherwise Fctr(True) is called, the checkbox and flag
     ''' fields are set, and bmn starts on a new thread.
     ''' </summary>
     Dim bhu As String
@@ -28,7 +28,7 @@ Partial Public Class BugaJib
         ' strings is set and before any thread starts.
         If config.DemoCheck(bhu, bhv, bhy, bhz, True) = False Then Return
 
-        bme(True)
+        Fctr(True)
         ' The checkbox is read here, on the UI thread, before the worker thread starts.
         bma = ck전자계산서용.Checked
         blz = True

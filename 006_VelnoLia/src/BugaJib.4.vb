@@ -368,11 +368,11 @@ Partial Public Class BugaJib
             End If
             blo.converter정렬(sort)
         Else
-            ' The method stops only when both grids are empty. It calls bme(False) and leaves
+            ' The method stops only when both grids are empty. It calls Fctr(False) and leaves
             ' before blx is set. If blo is empty but blp has rows, printing still goes ahead.
             If blp.fpS.RowCount = 0 Then
                 MsgBox("대상자가 전혀없습니다. 확인요(2006년도 1월 데이타)", MsgBoxStyle.OkOnly, Nothing)
-                Call bme(False)
+                Call Fctr(False)
                 Exit Sub
             End If
         End If

@@ -47,14 +47,14 @@ Partial Public Class BugaJib
             " and b.d일자 <= '" & SV_BDATE2 & "' " & cc & wk
 
             Dim da1 As New OleDb.OleDbDataAdapter(gtmp, drCN)
-            ' On any query failure the connection is closed, bRecord(False) is called, the message
+            ' On any query failure the connection is closed, Fctr(False) is called, the message
             ' is shown and the method returns before any list is touched, so rows filled for
             ' earlier years are dropped.
             Try
                 da1.Fill(One_Day)
             Catch ex As System.Exception
                 drCN.Close()
-                bRecord(False)
+                Fctr(False)
                 MsgBox(ex.Message)
                 Return
             End Try
@@ -339,7 +339,7 @@ Partial Public Class BugaJib
 
     End Sub
 
-    Private Sub BugaJib_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub BugaJib_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Escape closes the form; other keys do nothing.
         Select Case e.KeyCode
             Case Keys.Escape

@@ -90,12 +90,12 @@ Partial Public Class BugaJib
     ''' </summary>
     Private SelectDs As DataSet
     Private SelectDa As OleDbDataAdapter
-    Dim objView2 As DataView
+    Dim bht As DataView
 
     Dim date1 As String
     Dim date2 As String
-    Dim tablename As String
-    Dim Field As String
+    Dim bhw As String
+    Dim bhx As String
     Dim year1 As Integer
     Dim year2 As Integer
     Dim Corporation As String
@@ -106,12 +106,12 @@ Partial Public Class BugaJib
     ''' so their values carry over between runs on the same form instance unless they are reset to
     ''' zero first.
     ''' </summary>
-    Dim cnt As Decimal
-    Dim siup1 As Decimal
-    Dim f1 As Decimal
-    Dim f2 As Decimal
-    Dim f3 As Decimal
-    Dim f4 As Decimal
+    Dim bic As Decimal
+    Dim bid As Decimal
+    Dim bie As Decimal
+    Dim bif As Decimal
+    Dim big As Decimal
+    Dim bih As Decimal
     Dim f5 As Decimal
     Dim f6 As Decimal
     Dim f7 As Decimal
@@ -128,72 +128,72 @@ Partial Public Class BugaJib
     ''' Each list is Nothing until it is created with New. An ArrayList stores Object, so numbers
     ''' are boxed when added and must be cast back when read.
     ''' </summary>
-    Private list1 As ArrayList
-    Private list2 As ArrayList
-    Private list3 As ArrayList
-    Private list4 As ArrayList
-    Private list5 As ArrayList
-    Private list6 As ArrayList
-    Private list7 As ArrayList
-    Private list8 As ArrayList
-    Private list9 As ArrayList
-    Private list10 As ArrayList
-    Private list11 As ArrayList
-    Private list12 As ArrayList
-    Private list13 As ArrayList
-    Private list14 As ArrayList
-    Private list15 As ArrayList
-    Private list16 As ArrayList
-    Private list17 As ArrayList
-    Private list18 As ArrayList
-    Private list19 As ArrayList
-    Private list20 As ArrayList
-    Private list21 As ArrayList
-    Private list22 As ArrayList
-    Private list23 As ArrayList
-    Private list24 As ArrayList
-    Private list25 As ArrayList
-    Private list26 As ArrayList
-    Private list27 As ArrayList
-    Private list28 As ArrayList
-    Private list29 As ArrayList
-    Private list30 As ArrayList
-    Private list31 As ArrayList
-    Private list32 As ArrayList
-    Private list33 As ArrayList
-    Private list34 As ArrayList
-    Private list35 As ArrayList
-    Private list36 As ArrayList
+    Private biq As ArrayList
+    Private bir As ArrayList
+    Private bis As ArrayList
+    Private bit As ArrayList
+    Private biu As ArrayList
+    Private biv As ArrayList
+    Private biw As ArrayList
+    Private bix As ArrayList
+    Private biy As ArrayList
+    Private biz As ArrayList
+    Private bja As ArrayList
+    Private bjb As ArrayList
+    Private bjc As ArrayList
+    Private bjd As ArrayList
+    Private bje As ArrayList
+    Private bjf As ArrayList
+    Private bjg As ArrayList
+    Private bjh As ArrayList
+    Private bji As ArrayList
+    Private bjj As ArrayList
+    Private bjk As ArrayList
+    Private bjl As ArrayList
+    Private bjm As ArrayList
+    Private bjn As ArrayList
+    Private bjo As ArrayList
+    Private bjp As ArrayList
+    Private bjq As ArrayList
+    Private bjr As ArrayList
+    Private bjs As ArrayList
+    Private bjt As ArrayList
+    Private bju As ArrayList
+    Private bjv As ArrayList
+    Private bjw As ArrayList
+    Private bjx As ArrayList
+    Private bjy As ArrayList
+    Private bjz As ArrayList
     Private list37 As ArrayList
-    Private list38 As ArrayList
-    Private list39 As ArrayList
-    Private list40 As ArrayList
-    Private list41 As ArrayList
-    Private list42 As ArrayList
-    Private list43 As ArrayList
-    Private list44 As ArrayList
-    Private list45 As ArrayList
-    Private list46 As ArrayList
-    Private list47 As ArrayList
-    Private list48 As ArrayList
-    Private list49 As ArrayList
-    Private list50 As ArrayList
-    Private list51 As ArrayList
-    Private list52 As ArrayList
-    Private list53 As ArrayList
-    Private list54 As ArrayList
-    Private list55 As ArrayList
-    Private list56 As ArrayList
-    Private list57 As ArrayList
-    Private list58 As ArrayList
-    Private list59 As ArrayList
+    Private bkb As ArrayList
+    Private bkc As ArrayList
+    Private bkd As ArrayList
+    Private bke As ArrayList
+    Private bkf As ArrayList
+    Private bkg As ArrayList
+    Private bkh As ArrayList
+    Private bki As ArrayList
+    Private bkj As ArrayList
+    Private bkk As ArrayList
+    Private bkl As ArrayList
+    Private bkm As ArrayList
+    Private bkn As ArrayList
+    Private bko As ArrayList
+    Private bkp As ArrayList
+    Private bkq As ArrayList
+    Private bkr As ArrayList
+    Private bks As ArrayList
+    Private bkt As ArrayList
+    Private bku As ArrayList
+    Private bkv As ArrayList
+    Private bkw As ArrayList
     Private list60 As ArrayList
-    Private list61 As ArrayList
-    Private list62 As ArrayList
-    Private list63 As ArrayList
+    Private bky As ArrayList
+    Private bkz As ArrayList
+    Private bla As ArrayList
     Private list64 As ArrayList
-    Private list65 As ArrayList
-    Private list66 As ArrayList
+    Private blc As ArrayList
+    Private bld As ArrayList
     Private list67 As ArrayList
 
     ''' <summary>
@@ -204,13 +204,13 @@ Partial Public Class BugaJib
     Private FILENAME As String
     Private CP As String
     Private rows As Integer
-    Private row1 As Integer
-    Private row2 As Integer
-    Private 이장명 As String
-    Private 사용인감 As String
-    Private 생년월일 As String
-    Dim Frm_Print As frmPRINT
-    Dim Frm_Print1 As frmPRINT
+    Private blj As Integer
+    Private blk As Integer
+    Private bll As String
+    Private blm As String
+    Private bln As String
+    Dim blo As frmPRINT
+    Dim blp As frmPRINT
     Dim 타사업장 As String = ""
     Dim 등록번호명 As String = ""
     Dim 작성일자 As String
@@ -230,11 +230,11 @@ Partial Public Class BugaJib
     ''' Inside this class the bare name Timer resolves to this Integer field, which is why the
     ''' control above is declared with its fully qualified type name.
     ''' </summary>
-    Dim Timer As Integer
+    Dim blw As Integer
     ''' <summary>
     ''' Starts as False, like the other Boolean fields below, until code sets it.
     ''' </summary>
-    Dim StopFlag As Boolean
+    Dim blx As Boolean
     Dim Start As Integer
     Dim BtnStart As Boolean
     Dim BtnPress As Boolean

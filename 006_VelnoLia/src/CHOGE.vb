@@ -37,7 +37,6 @@ Partial Public Class CHOGE
     Friend WithEvents rd자금출납부 As System.Windows.Forms.RadioButton
 
     '명령 수행자 '1:출력 계정과목 선택 '2:출력데이터 조작 '3:출력 기간선택 '4:
-    Public WORK As Integer = 1
     Public is일계표용 As Boolean '//현금출납부 윈도우가 일계표에서 띄워졌는지
     ''' <summary>
     ''' Starts as Nothing because no ArrayList is created here, so it holds nothing until some code

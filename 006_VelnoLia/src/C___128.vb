@@ -57,6 +57,7 @@ Public Class C바코드128
     Private m_intYw As Integer
 
     Private is코드인쇄 As Boolean = False '코드를 바코드의 하단에 인쇄할지 결정
+    Private 디버깅 As Boolean = False '디버깅 중이면 코드 생성과 인쇄를 건너뜀
     ''' <summary>
     ''' When this is Nothing and text is requested, GenerateBarcode falls back to a 7-point default
     ''' font and stores it here.

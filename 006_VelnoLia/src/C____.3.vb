@@ -21,6 +21,10 @@ Public Class C본사재고
     ''' left empty when C매장재고.is재고조건처리 rejects the row count.
     ''' </summary>
     Public itemcode조건 As String = ""
+    ''' <summary>
+    ''' What the " AND (" opening of the item clause becomes in the 매장재고 query (svFJEGO = 2).
+    ''' </summary>
+    Private Const cm_품목조건2 As String = " AND ("
     Private dt_Account As New DataTable
 
     ''' <summary>

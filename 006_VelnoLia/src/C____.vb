@@ -1,6 +1,6 @@
 Public Class C즐겨찾기
     Public Sub New()
-        ini()
+        read메뉴아이콘배열()
     End Sub
      
 

@@ -192,8 +192,5 @@ Partial Public Class DeskAspPermit
     ''' <summary>
     ''' Approval passes False to ejg and does nothing else in this handler.
     ''' </summary>
-    Private Sub bt승인_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt승인.Click
-        ejg(False)
-    End Sub
 
 End Class

@@ -340,7 +340,7 @@ Partial Public Class DeskAspPermit
     ''' Inserts one new approved kt유저등록 row built from the combo, the up-down and dt1, numbered one
     ''' past the current maximum 순번.
     ''' </summary>
-    Private Sub bt승인_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub bt승인_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt승인.Click
         Dim cd2 As OleDbDataAdapter
         Dim cb2 As OleDbCommandBuilder
         Dim dt2 As DataTable

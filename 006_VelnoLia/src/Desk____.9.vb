@@ -15,7 +15,6 @@ Partial Public Class Desk특수업종
     ''' Expiry date as formatted by DTOC4, shared by the confirmation prompt, the TSYANG update and
     ''' the BIGO text of the new receipt.
     ''' </summary>
-    Dim jrg As String
     '------------------------------------
 
 #End Region

@@ -234,16 +234,6 @@ Partial Public Class Desk용지주문관리
     End Sub
 #End Region
 
-    Private Sub fpS_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles fpAI.CellClick
-
-        ' Returns at once when the fpAI sheet has no rows.
-        If fpAIS.RowCount = 0 Then Exit Sub
-
-        Dim aRow As Integer = e.Row
-        Dim aCol As Integer = e.Column
-
-
-    End Sub
 
 #Region "위치이동 관련코드"
 

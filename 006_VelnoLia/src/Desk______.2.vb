@@ -88,11 +88,6 @@ Partial Public Class Desk서비스메신저
     ''' Each tick re-enables the average-time label. Load starts this timer as one of its last
     ''' steps.
     ''' </summary>
-    Private Sub Timer_2sec_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
-        lb평균처리시간라벨.Enabled = True
-    End Sub
-    Private Sub bt수정_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-    End Sub
     Private Sub Desk서비스메신저_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         config.x질문과답변화면 = True
         '보조창모드일경우 자동갱신해제

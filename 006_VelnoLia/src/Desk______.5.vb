@@ -23,13 +23,9 @@ Partial Public Class Desk서비스메신저
     Dim hql As Integer
     Dim hqm As Integer
     Dim hqn As Integer
-    Dim hqo As String
-    Dim hqp As String
     Dim hqq As String
     Dim hqt As String
     Dim hqv As String
-    Dim hqw As String
-    Dim hqx As String
     Dim hqy As String
     Dim hqz As String
     Dim hrd As String
@@ -38,13 +34,6 @@ Partial Public Class Desk서비스메신저
     ''' </summary>
     Dim hro As String
 
-    Friend WithEvents tb답변자 As System.Windows.Forms.TextBox
-    Friend WithEvents tb답변 As System.Windows.Forms.TextBox
-    Friend WithEvents tb질문 As System.Windows.Forms.TextBox
-    Friend WithEvents bt수정 As System.Windows.Forms.Button
-    Friend WithEvents fpS As FarPoint.Win.Spread.SheetView
-    Friend WithEvents lb평균처리시간라벨 As System.Windows.Forms.Label
-    Friend WithEvents lb첨부파일 As System.Windows.Forms.Label
 
     Private Sub bt추가_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt추가.Click
 #If dnLOGIC Then

@@ -133,7 +133,6 @@ Partial Class Desk서비스메신저
 	Friend WithEvents ctm세무법률상담전송 As System.Windows.Forms.MenuItem
 	Friend WithEvents lb사용제품 As System.Windows.Forms.Label
 
-	Public is보조창모드 As Boolean
 	Public p초기검색모드 As Integer
 	Private mNumber1 As Integer
 	Private mText1 As String

@@ -7,7 +7,6 @@ Partial Public Class GURMAN
     ''' The mode in uzs picks how vak merges rows: 2 matches on one key column, 3 to 7 also match on
     ''' more columns, and any other value skips merging and only copies rows.
     ''' </summary>
-    Dim uzs As Integer
 
     ''' <summary>
     ''' Collapses duplicate rows of b in place, adds up their numeric fields into the surviving row,

@@ -141,7 +141,7 @@ Partial Public Class GURMAN
     Private mStr15 As String
     Private mStr16 As String
     Private mStr17 As String
-    Private mIntArr() As Integer
+    Private uoq() As Integer
     Private mInt04 As Integer
     Private mStr18 As String
     Private mStr19 As String
@@ -187,7 +187,7 @@ Partial Public Class GURMAN
     Private mDec007 As Decimal
     Private mDec008 As Decimal
     Private mStr42 As String
-    Private mStr43 As String
+    Private uqg As String
     Private mStr44 As String
     Private mStr45 As String
     Private mFlag03 As Boolean
@@ -196,7 +196,7 @@ Partial Public Class GURMAN
     Private mInt12 As Integer
     Private mInt13 As Integer, mInt14 As Integer
     Private mInt15 As Integer
-    Private mStr48 As String, mStr49 As String, mStr50 As String, mStr51 As String, mStr52 As String, mStr53 As String
+    Private uqq As String, mStr49 As String, mStr50 As String, mStr51 As String, uqu As String, mStr53 As String
     ''' <summary>
     ''' These arrays are Nothing until they are sized. ReDim without Preserve discards the existing
     ''' elements and resets them to their defaults.
@@ -247,37 +247,37 @@ Partial Public Class GURMAN
     Private mList2 As ArrayList
     Private mList3 As ArrayList
 
-    Private mDec131 As Decimal
-    Private mDec132 As Decimal
-    Private mDec133 As Decimal
-    Private mDec134 As Decimal
+    Private uwa As Decimal
+    Private uwb As Decimal
+    Private uwc As Decimal
+    Private uwd As Decimal
 
     Private mFlag04 As Boolean
     Private mFlag05 As Boolean
 
-    Private mInt21 As Integer
-    Private mStr54 As String
+    Private uwg As Integer
+    Private uwh As String
 
     Private mFlag06 As Boolean
     Private mStr55 As String
 
     Private mDec135 As Decimal, mDec136 As Decimal, mDec137 As Decimal, mDec138 As Decimal, mDec139 As Decimal
-    Private mDec140 As Decimal, mDec141 As Decimal, mDec142 As Decimal
+    Private uwp As Decimal, uwq As Decimal, mDec142 As Decimal
     Private mDec143 As Decimal, mDec144 As Decimal, mDec145 As Decimal, mDec146 As Decimal
     Private mDec147 As Decimal, mDec148 As Decimal, mDec149 As Decimal, mDec150 As Decimal
-    Private mDec151 As Decimal, mDec152 As Decimal, mDec153 As Decimal, mDec154 As Decimal
+    Private mDec151 As Decimal, uxb As Decimal, mDec153 As Decimal, mDec154 As Decimal
     Private mDec155 As Decimal, mDec156 As Decimal, mDec157 As Decimal, mDec158 As Decimal, mDec159 As Decimal
     Private mDec160 As Decimal, mDec161 As Decimal, mDec162 As Decimal, mDec163 As Decimal, mDec164 As Decimal
     Private mDec165 As Decimal
-    Private mDec166 As Decimal, mDec167 As Decimal, mDec168 As Decimal, mDec169 As Decimal, mDec170 As Decimal
+    Private uxp As Decimal, uxq As Decimal, mDec168 As Decimal, mDec169 As Decimal, mDec170 As Decimal
     Private mDec171 As Decimal, mDec172 As Decimal, mDec173 As Decimal, mDec174 As Decimal, mDec175 As Decimal
-    Private mDec176 As Decimal, mDec177 As Decimal, mDec178 As Decimal, mDec179 As Decimal
+    Private mDec176 As Decimal, mDec177 As Decimal, uyb As Decimal, mDec179 As Decimal
     Private mDec180 As Decimal, mDec181 As Decimal, mDec182 As Decimal, mDec183 As Decimal
     Private mDec184 As Decimal, mDec185 As Decimal, mDec186 As Decimal, mDec187 As Decimal
     Private mDec188 As Decimal, mDec189 As Decimal, mDec190 As Decimal, mDec191 As Decimal
-    Private mDec192 As Decimal, mDec193 As Decimal, mDec194 As Decimal, mDec195 As Decimal
+    Private uyp As Decimal, uyq As Decimal, mDec194 As Decimal, mDec195 As Decimal
     Private mDec196 As Decimal, mDec197 As Decimal, mDec198 As Decimal, mDec199 As Decimal
-    Private mDec200 As Decimal, mDec201 As Decimal, mDec202 As Decimal, mDec203 As Decimal, mDec204 As Decimal
+    Private mDec200 As Decimal, mDec201 As Decimal, mDec202 As Decimal, mDec203 As Decimal, uzb As Decimal
     Private mDec205 As Decimal, mDec206 As Decimal, mDec207 As Decimal, mDec208 As Decimal, mDec209 As Decimal
     Private mDec210 As Decimal, mDec211 As Decimal, mDec212 As Decimal
 
@@ -298,9 +298,9 @@ Partial Public Class GURMAN
     Private mPrintForm2 As frmPRINT
     Private mInt23 As Integer
     Private mInt24 As Integer
-    Private mStr56 As String
-    Private mStr57 As String
-    Private mStr58 As String
+    Private uzt As String
+    Private uzu As String
+    Private uzv As String
     Private mTable3 As DataTable
 
     ''' <summary>

@@ -13,7 +13,7 @@ Partial Public Class HABGE
     ''' into category subtotals and a grand total. It then writes category rows, detail rows and a
     ''' final total row into vsn.fpS.
     ''' </summary>
-    Private Sub vsw()
+    Private Sub PR_시산표인쇄()
 
         Dim vConn As OleDbConnection
         Dim VSLINE As String

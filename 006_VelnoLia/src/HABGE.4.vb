@@ -1,7 +1,7 @@
 Partial Public Class HABGE
     Inherits System.Windows.Forms.Form
 
-    Private Sub vsx()
+    Private Sub PR_대차대조표인쇄()
         Dim IO1 As Integer
 
         ' The report is built only when this permission check passes; otherwise the method returns

@@ -5,7 +5,7 @@ Partial Public Class HABGE
     Inherits System.Windows.Forms.Form
 
 
-#Region "계정별손익계산서 - vsy"
+#Region "계정별손익계산서 - PR_손익계산서인쇄_년월"
     ''' <summary>
     ''' Builds the two-year comparison in a report window (vsn) in four steps. First it sets up the
     ''' window and runs any closing or inventory dialogs. It then reads the ledger rows into AR1 for
@@ -13,7 +13,7 @@ Partial Public Class HABGE
     ''' groups, and writes section, group and account rows into the grid. Any failed check or
     ''' cancelled dialog exits before a single row is written.
     ''' </summary>
-    Private Sub vsy()
+    Private Sub PR_손익계산서인쇄_년월()
         ' When e6EgGHlmH returns False the method ends before any window is created or registered.
         If e6EgGHlmH(9532) = False Then Exit Sub
         vsn = New frmPRINT

@@ -9,7 +9,7 @@ Partial Public Class HABGE
     ''' below them are known. If a dialog is cancelled or a closing check fails, the method exits
     ''' before any statement row is written and before the window is shown.
     ''' </summary>
-    Private Sub vsz()
+    Private Sub PR_제조원가명세서인쇄_년월()
         ' A new print form is created on every call and is added to config.al독립폼, paired with an
         ' empty string, before any check that can exit.
         vsn = New frmPRINT

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On 
 Partial Public Class HABGE
 	Inherits System.Windows.Forms.Form
-    Private Sub vtb()
+    Private Sub PR_대차대조표보고식인쇄()
         ' DkSum is indexed directly by account number, with column 1 for the base period and
         ' column 2 for the comparison period. DjSum and DwkSum are indexed by the order of rows
         ' read, with column 1 seeded from 합계 and column 2 from 기금.
@@ -38,7 +38,7 @@ Partial Public Class HABGE
         Dim nACCOUNT_END As Integer
         Dim nMONTH_START As Integer
         Dim nMONTH_END As Integer
-        Dim nARR_ROW_MAX, nGURAR_ROW As Integer
+        Dim nARR_ROW_MAX, nGURAR_ROW, nPRINT_ROW As Integer
         Dim nSUM As Integer
         Dim strDATEA, strDATEB As String
         Dim ConnDb As OleDb.OleDbConnection
@@ -402,10 +402,10 @@ Partial Public Class HABGE
         For j = 9 + 1 To nARR_ROW_MAX
             nCHASEONG_INDEX = GURARR인덱스정렬(j)
             strACCOUNT_INFO = drLEFT(GURARR(nCHASEONG_INDEX), 4)
-            ' Only entries whose first two characters are 사업 are passed to APLUS_PRINT with their
+            ' Only entries whose first two characters are 사업 are passed to vta with their
             ' base and comparison sums. The running totals are the last two arguments.
             If drLEFT(strACCOUNT_INFO, 2) = "사업" Then
-                Call APLUS_PRINT(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkA_TOTAL_TEMP, DkA_TOTAL_NANG_TEMP)
+                Call vta(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkA_TOTAL_TEMP, DkA_TOTAL_NANG_TEMP)
             End If
         Next j
         ' nPRINT_ROW is pointed back at the reserved row, so the subtotal lands above whatever
@@ -432,7 +432,7 @@ Partial Public Class HABGE
             nCHASEONG_INDEX = GURARR인덱스정렬(j)
             strACCOUNT_INFO = drLEFT(GURARR(nCHASEONG_INDEX), 4)
             If drLEFT(strACCOUNT_INFO, 2) = "비목" Then
-                Call APLUS_PRINT(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkD_TOTAL_TEMP, DkD_TOTAL_NANG_TEMP)
+                Call vta(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkD_TOTAL_TEMP, DkD_TOTAL_NANG_TEMP)
             End If
         Next j
         nPRINT_ROW = nGURAR_ROW

@@ -86,10 +86,10 @@ Partial Public Class HABGE
     ''' These OleDb objects and the sql string are shared by every method of the partial class, so a
     ''' reader left open affects later queries on the same connection.
     ''' </summary>
-    Dim myConnection As System.Data.OleDb.OleDbConnection
-    Dim myCommand As System.Data.OleDb.OleDbCommand
-    Dim myCommandBuilder As System.Data.OleDb.OleDbCommandBuilder
-    Dim myDataReader As System.Data.OleDb.OleDbDataReader
+    Dim vru As System.Data.OleDb.OleDbConnection
+    Dim vrv As System.Data.OleDb.OleDbCommand
+    Dim vrw As System.Data.OleDb.OleDbCommandBuilder
+    Dim vrx As System.Data.OleDb.OleDbDataReader
     Dim sql As String
     Dim dk1234 As String
     Dim 전년도월1 As String '여기서 전년도월은 인쇄할때 인쇄내용에 들어가는 연월
@@ -102,8 +102,8 @@ Partial Public Class HABGE
     Dim rowprint As Integer '수기로 인쇄할 때 총 몇행이 있는지 '
     Dim row3总 As Integer '보고식 손익계산서 로우값 설정
     Dim col1, col2 As Integer
-    Dim arrARRAY As ArrayList
-    Dim value As Decimal
+    Dim vsl As ArrayList
+    Dim vsm As Decimal
     ''' <summary>
     ''' This field holds a frmPRINT instance.
     ''' </summary>

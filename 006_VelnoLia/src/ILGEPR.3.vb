@@ -47,7 +47,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
         wcv.c환경줄디폴트 = "1,13"
         wcv.c환경폰트디폴트 = "Arial"
 
-        ' The form's default sheet is removed, so only the pages added by wdl remain.
+        ' The form's default sheet is removed, so only the pages added by 일계표작성 remain.
         wcv.fp.Sheets.Remove(wcv.fpS)
 
         Dim cn As New OleDb.OleDbConnection(ConnStr) : cn.Open()
@@ -56,7 +56,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
         End If
 
         ' ILMAGAM works on this form's own DataSet, adapters and views, so its day closing changes
-        ' what dv전표 shows for the following wdl call.
+        ' what dv전표 shows for the following 일계표작성 call.
         Dim mject As New ILMAGAM
         mject.ds = ds : mject.ap = ap : mject.ap월계 = ap월계
         mject.dv전표 = dv전표 : mject.dv월계 = dv월계
@@ -71,7 +71,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
         End If
 
         Dim i_Page As Int32 = 0
-        ' Each day advances wca by six in total (1 + 1, then either wdl or +4). For example, a
+        ' Each day advances wca by six in total (1 + 1, then either 일계표작성 or +4). For example, a
         ' difference of 3 days gives a maximum of 18.
         PBar1.Maximum = F날짜차이(MDAY1, wcd) * 6
         wca = 0
@@ -84,7 +84,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
             ' A single-day report always prints, even when there are no slips; in a range, empty
             ' days are skipped.
             If MDAY1 = wcd Or dv전표.Count > 0 Then
-                Call wdl(cn, i_Page, wcv, mject)
+                Call 일계표작성(cn, i_Page, wcv, mject)
                 i_Page = i_Page + 1
             Else
                 wca = wca + 4

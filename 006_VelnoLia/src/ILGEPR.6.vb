@@ -462,7 +462,7 @@ Partial Public Class ILGEPR
 
     End Sub
 
-    Private Sub wds(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub wds(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tb거래처시작범위.KeyUp, tb거래처끝범위.KeyUp
         Select Case e.KeyCode
             Case Keys.Escape
                 ' Marking the key handled stops further processing of Escape before the form
@@ -477,6 +477,86 @@ Partial Public Class ILGEPR
         ' Show is modeless, so the help window stays open next to this form; it opens help topic
         ' 206.
         dlg.Show()
+    End Sub
+
+    Private Sub bt종료_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt종료.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Form 17 of frm양식변경 is the 매출이익리스트 layout that wdj reads.
+    ''' </summary>
+    Private Sub bt매출이익양식변경_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt매출이익양식변경.Click
+        Dim frm양식변경 As New frm양식변경(17)
+        frm양식변경.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The two pickers keep MDAY1 and wcd, the first and last day every report reads, in the text
+    ''' form DTOC gives.
+    ''' </summary>
+    Private Sub dt1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dt1.ValueChanged
+        MDAY1 = DTOC(dt1.Value, False, 0)
+    End Sub
+
+    Private Sub dt2_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dt2.ValueChanged
+        wcd = DTOC(dt2.Value, False, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Start time of the running job in seconds, for the elapsed time on lbTIME.
+    ''' </summary>
+    Dim wdu As Integer
+
+    ''' <summary>
+    ''' True enters job mode: the timer runs, printing is disabled, the progress and done flag are
+    ''' reset and the start time is taken. False leaves it and restores the cursor.
+    ''' </summary>
+    Private Sub wdh(ByVal a As Boolean)
+        Timer1.Enabled = a
+        bt인쇄.Enabled = Not a
+        If a Then
+            wca = 0 : wcb = False
+            wdu = CInt(ToSECOND(x가상시계))
+        Else
+            Me.Cursor = Cursors.Arrow
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Builds the chosen report on PER1 into a new frmPRINT: the profit list through wdj, the daily
+    ''' report and the cash book through wdk. Timer1 shows it once wcb is set.
+    ''' </summary>
+    Private Sub bt인쇄_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt인쇄.Click
+        MDAY1 = DTOC(dt1.Value, False, 0)
+        wcd = DTOC(dt2.Value, False, 0)
+        wdh(True)
+        wcv = New frmPRINT
+        Me.Cursor = Cursors.WaitCursor
+        If rd매출이익리스트.Checked Then
+            PER1 = New System.Threading.Thread(AddressOf wdj)
+        Else
+            PER1 = New System.Threading.Thread(AddressOf wdk)
+        End If
+        PER1.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the progress of the job (wca of PBar1.Maximum) and the elapsed time; once wcb is set,
+    ''' job mode ends and the print form opens, docked in the main window unless the setting says
+    ''' otherwise.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
+        If PBar1.Maximum > 0 And wca <= PBar1.Maximum Then
+            PBar1.Value = wca : lbPer.Text = ROUND(PBar1.Value / PBar1.Maximum * 100, 1) & "%"
+        End If
+        Dim nScd As Integer = CInt(ToSECOND(x가상시계) - wdu)
+        If nScd > 0 Then lbTIME.Text = ToTIME(nScd, False)
+        If wcb Then
+            wdh(False)
+            If cfg숫자("인쇄시에 화면보여주기", Nothing, "") = 0 Then wcv.MdiParent = n메인폼
+            wcv.Show()
+        End If
     End Sub
 
 End Class

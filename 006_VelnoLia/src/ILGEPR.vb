@@ -128,6 +128,14 @@ Partial Public Class ILGEPR
     End Sub
 
     ''' <summary>
+    ''' Opened from a slip screen (ILMAIN) on the day it shows: both pickers start on that day.
+    ''' </summary>
+    Public Sub New(ByVal mDate As String)
+        Me.New()
+        dt1.Value = CTOD(mDate) : dt2.Value = CTOD(mDate)
+    End Sub
+
+    ''' <summary>
     ''' disposing is True on an explicit Dispose call and False from the finalizer, so only the
     ''' first case releases the managed components container, and the base call runs in both cases.
     ''' </summary>

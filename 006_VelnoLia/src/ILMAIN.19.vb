@@ -454,4 +454,134 @@ Partial Public Class ILMAIN
         cb입력구분.SelectedIndex = n - 1
     End Sub
 
+    ''' <summary>
+    ''' Paste and file writing need entries in the copy buffer wmc, as wnj sets them.
+    ''' </summary>
+    Private Sub ct리스트_Popup(ByVal a As Object, ByVal b As System.EventArgs) Handles ct리스트.Popup
+        ctm붙여넣기.Enabled = ctm복사읽기.Enabled AndAlso wmc IsNot Nothing AndAlso wmc.Count > 0
+        ctm화일쓰기.Enabled = ctm붙여넣기.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' After a Yes the edits not yet saved are dropped and the entries are read again through wpo.
+    ''' </summary>
+    Private Sub ctm다시읽기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm다시읽기.Click
+        If MsgBox("전표를 다시 읽으시겠습니까?", MsgBoxStyle.YesNo, "다시읽기") = MsgBoxResult.No Then Exit Sub
+        wlk = False
+        Dim cn As New OleDb.OleDbConnection(config.ConnStr)
+        cn.Open()
+        wpo(cn, "") : wnj(cn, True)
+        cn.Close()
+    End Sub
+
+    ''' <summary>
+    ''' An entry takes two sheet rows, so a blank entry is two rows put in front of the active
+    ''' entry; wno then numbers and prepares the entries from there on.
+    ''' </summary>
+    Private Sub ctm빈줄삽입_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm빈줄삽입.Click
+        Dim n As Integer = woe(fpS.ActiveRowIndex)
+        fpS.AddRows(L1(n), 2)
+        Dim cn As New OleDb.OleDbConnection(config.ConnStr)
+        cn.Open()
+        wno(cn, n, -1, False)
+        cn.Close()
+        wlk = True
+        woi(n)
+    End Sub
+
+    ''' <summary>
+    ''' First and last entry a 삭제 or 복사읽기 item covers: from the first entry to the active one,
+    ''' from the active one to the last, all of them, or (선택, and bt삭제) the entries with a selected
+    ''' row, the active entry when none is selected.
+    ''' </summary>
+    Private Function F범위(ByVal a As Object) As Integer()
+        Dim n As Integer = woe(fpS.ActiveRowIndex)
+        If a Is ctm삭제처음부터 Or a Is ctm복사읽기처음부터 Then Return New Integer() {0, n}
+        If a Is ctm삭제끝까지 Or a Is ctm복사읽기끝까지 Then Return New Integer() {n, wof() - 1}
+        If a Is ctm삭제전체 Or a Is ctm복사읽기전체 Then Return New Integer() {0, wof() - 1}
+        Dim 시작 As Integer = -1, 끝 As Integer = -1
+        For mR As Integer = 0 To wof() - 1
+            If fpS.IsSelected(L1(mR), 0) Or fpS.IsSelected(L2(mR), 0) Then
+                If 시작 = -1 Then 시작 = mR
+                끝 = mR
+            End If
+        Next
+        If 시작 = -1 Then 시작 = n : 끝 = n
+        Return New Integer() {시작, 끝}
+    End Function
+
+    ''' <summary>
+    ''' One sheet row as an array over all columns: the texts for the copy buffer, the values for the
+    ''' deleted lists.
+    ''' </summary>
+    Private Function F행자료(ByVal row As Integer, ByVal is텍스트 As Boolean) As Object()
+        Dim ar(fpS.ColumnCount - 1) As Object
+        For k As Integer = 0 To fpS.ColumnCount - 1
+            If is텍스트 Then ar(k) = fpS.Cells(row, k).Text Else ar(k) = fpS.Cells(row, k).Value
+        Next
+        Return ar
+    End Function
+
+    ''' <summary>
+    ''' Fills the copy buffer with the covered entries: wmc gets their first rows and wmd their
+    ''' second rows, which the paste items and wqh read.
+    ''' </summary>
+    Private Sub ctm복사읽기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm복사읽기선택.Click, ctm복사읽기처음부터.Click, ctm복사읽기끝까지.Click, ctm복사읽기전체.Click
+        Dim r() As Integer = F범위(a)
+        wmc = New ArrayList : wmd = New ArrayList
+        For mR As Integer = r(0) To r(1)
+            wmc.Add(F행자료(L1(mR), True))
+            wmd.Add(F행자료(L2(mR), True))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Removes the covered entries after a Yes. Their rows go to wna and wnb, the pair that
+    ''' m삭제취소종료처리 takes.
+    ''' </summary>
+    Private Sub ctm삭제_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm삭제선택.Click, ctm삭제처음부터.Click, ctm삭제끝까지.Click, ctm삭제전체.Click, bt삭제.Click
+        If wof() = 0 Then Exit Sub
+        Dim r() As Integer = F범위(a)
+        If MsgBox("선택된 행을 삭제하시겠습니까?", MsgBoxStyle.YesNo, "확인") = MsgBoxResult.No Then Exit Sub
+        If wna Is Nothing Then wna = New ArrayList : wnb = New ArrayList
+        For mR As Integer = r(1) To r(0) Step -1
+            wna.Add(F행자료(L1(mR), False))
+            wnb.Add(F행자료(L2(mR), False))
+            fpS.RemoveRows(L1(mR), 2)
+        Next
+        fpS.ClearSelection()
+        wlk = True
+        If wof() = 0 Then wnm(wml, True)
+        If wof() > 0 Then woi(Math.Min(r(0), wof() - 1))
+    End Sub
+
+    ''' <summary>
+    ''' Reads a sheet file that wqh wrote back into the copy buffer: even rows into wmc, odd rows into
+    ''' wmd, over the columns of this sheet.
+    ''' </summary>
+    Private Sub ctm화일읽기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm화일읽기.Click
+        Dim ff As New FarPoint.Win.Spread.FpSpread
+        Dim fs As New FarPoint.Win.Spread.SheetView : ff.Sheets.Add(fs)
+        fs.DefaultStyle.CellType = util_Farpoint.TxtCell
+        Dim oD As New System.Windows.Forms.OpenFileDialog
+        oD.FileName = "거래처정리"
+        oD.Filter = "Farpoint스프레드시트(*.sxml)|*.sxml"
+        Try
+            If oD.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso oD.FileName.Trim() <> "" Then
+                FarPoint.Win.Spread.Model.SpreadSerializer.OpenXml(ff, oD.FileName)
+                wmc = New ArrayList : wmd = New ArrayList
+                For j As Integer = 0 To fs.RowCount \ 2 - 1
+                    Dim s1(fpS.ColumnCount - 1) As Object, s2(fpS.ColumnCount - 1) As Object
+                    For k As Integer = 0 To fpS.ColumnCount - 1
+                        s1(k) = fs.Cells(j * 2, k).Text
+                        s2(k) = fs.Cells(j * 2 + 1, k).Text
+                    Next
+                    wmc.Add(s1) : wmd.Add(s2)
+                Next
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 End Class

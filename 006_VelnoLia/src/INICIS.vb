@@ -3,7 +3,7 @@
 ''' the docked embedded browser. The form targets the gateway's mobile endpoint, and P_NEXT_URL
 ''' names the page that receives the result.
 ''' </summary>
-Public Class INICIS
+Partial Public Class INICIS
     Private Sub Form_Load(ByVal _SenderObject As System.Object, ByVal E As System.EventArgs) Handles MyBase.Load
         Dim sHTML As String
         sHTML = "<html>" & vbCrLf

@@ -47,11 +47,10 @@ Public Class ItemMerge
     Private Sub ItemMerge_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Text = "" & WORK & " - 아이템변환 로직"
 
-        With config
             ' cfgFCOLOR 0 gives both grids the black skin with the system control colour. Any
             ' other value uses the yellow skin and cfg가변창바탕색, which util.F버튼색상처리 also applies to
             ' the four main buttons.
-            If .cfgFCOLOR = 0 Then
+            If config.cfgFCOLOR = 0 Then
                 Fp외부S.ActiveSkin = util_Farpoint.BlackSkin
                 fpS.ActiveSkin = util_Farpoint.BlackSkin
                 BackColor = SystemColors.Control
@@ -62,7 +61,6 @@ Public Class ItemMerge
                 Dim fc As Color = BackColor
                 Call util.F버튼색상처리(fc, bt변환실시, bt양식변경, bt전체선택, bt파일불러오기)
             End If
-        End With
 
 
 

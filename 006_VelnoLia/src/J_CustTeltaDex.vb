@@ -16,7 +16,6 @@ Imports System.Security.Cryptography
 
 Imports BarcodeLib
 
-Imports Interop.SHDocVw
 
 Imports System.Runtime.InteropServices.Marshal
 

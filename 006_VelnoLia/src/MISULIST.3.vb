@@ -4,11 +4,6 @@ Partial Public Class MISULIST
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Holds the option buttons and check boxes together in one array; it is filled once the form
-    ''' loads, and nothing shown here reads it afterwards.
-    ''' </summary>
-    Dim 기존상태 As Object()
-    ''' <summary>
     ''' Raised only at the end of loading, just before the period setup and layout change are run
     ''' for the first time.
     ''' </summary>
@@ -75,7 +70,7 @@ Partial Public Class MISULIST
     ''' Saves the screen's choices as one fixed-position string and stops any running worker; the
     ''' order of the pieces must match the positions MISULIST_Load reads back.
     ''' </summary>
-    Private Sub MISULIST_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MISULIST_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(15048) Then Exit Sub
         Dim TEXT As String = ""
 
@@ -122,7 +117,7 @@ Partial Public Class MISULIST
     ''' positions from the settings string; if nothing is stored, the default string is used
     ''' instead.
     ''' </summary>
-    Private Sub MISULIST_Load(sender As Object, e As System.EventArgs)
+    Private Sub MISULIST_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(15052) Then Exit Sub
 
         Me.KeyPreview = True
@@ -139,7 +134,7 @@ Partial Public Class MISULIST
         End If
 
 
-        기존상태 = {rd미수미지급, rd미수, rd미지급,
+        선택컨트롤 = {rd미수미지급, rd미수, rd미지급,
                     ck전체출력, ck당월매출, ck당월출금, ck당월매입, ck전월잔액, ck당월입금, ck당월발생, ck당월잔액, ck가거래처제외, ck공란거래처제외,
                     ck제외거래처포함, ck간이자산평가검증용, ck휴대폰문자메시지, ck일평균미수인쇄,
                     ck소계, ck한건소계표시, ck월별미수당월제외, ck소계만출력}
@@ -276,7 +271,7 @@ Partial Public Class MISULIST
         ' Runs the period setup and the layout change once, now that the saved choices are in
         ' place.
         Me.Dt범위Setting(sender, e)
-        Me.bt양식변경Click(sender, e)
+        Me.bt양식변경_Click(sender, e)
     End Sub
 
     ''' <summary>

@@ -9,7 +9,7 @@ Partial Public Class MISULIST
     ''' figures into form-level fields, writes the cells and moves kept rows up. The finished rows
     ''' go to the text-message list, the external partner list or the totals view. ahai is set True
     ''' only when the end is reached. Each failure after the connection opens closes it, restores
-    ''' the cursor and calls ahfp(False).
+    ''' the cursor and calls Thread시작버튼처리(False).
     ''' </summary>
     Private Sub 프린트_준비()
         Dim dt최근거래 As DataTable
@@ -354,7 +354,7 @@ Partial Public Class MISULIST
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
             cn.Close()
-            ahfp(False)
+            Thread시작버튼처리(False)
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
             Exit Sub
         End Try
@@ -462,7 +462,7 @@ Partial Public Class MISULIST
                 Catch ex As Exception
                     Me.Cursor = Cursors.Arrow
                     cn.Close()
-                    ahfp(False)
+                    Thread시작버튼처리(False)
                     MsgBox(ex.Message, MsgBoxStyle.OkOnly)
                     Exit Sub
                 End Try
@@ -487,7 +487,7 @@ Partial Public Class MISULIST
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
             cn.Close()
-            ahfp(False)
+            Thread시작버튼처리(False)
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
             Exit Sub
         End Try
@@ -516,7 +516,7 @@ Partial Public Class MISULIST
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 cn.Close()
-                ahfp(False)
+                Thread시작버튼처리(False)
                 MsgBox(ex.Message, MsgBoxStyle.OkOnly)
                 Exit Sub
             End Try
@@ -536,7 +536,7 @@ Partial Public Class MISULIST
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 cn.Close()
-                ahfp(False)
+                Thread시작버튼처리(False)
                 MsgBox(ex.Message, MsgBoxStyle.OkOnly)
                 Exit Sub
             End Try
@@ -1618,18 +1618,18 @@ Partial Public Class MISULIST
         If ahfj.fpS.RowCount = 0 Then
             ahfj.Dispose()
             Me.Cursor = Cursors.Arrow
-            ahfp(False)
+            Thread시작버튼처리(False)
             MsgBox("", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
         ' Text-message mode needs one particular item as the first column and at least six
         ' columns. Each row's first six cell texts, plus two blanks, become one entry of
         ' config.xSMS메시지, and xSMS연동금지 stays raised while the list is filled.
-        If ahbg Then
+        If 문자메시지출력 Then
             If util.HSCAN(ahfj.spFIELD, "") = -1 OrElse ahfj.pos("", True) <> 0 Then
                 ahfj.Dispose()
                 Me.Cursor = Cursors.Arrow
-                ahfp(False)
+                Thread시작버튼처리(False)
                 MsgBox("", MsgBoxStyle.Information, "")
                 ahfj.Dispose()
                 Exit Sub
@@ -1637,7 +1637,7 @@ Partial Public Class MISULIST
             If ahfj.fpS.ColumnCount < 6 Then
                 ahfj.Dispose()
                 Me.Cursor = Cursors.Arrow
-                ahfp(False)
+                Thread시작버튼처리(False)
                 MsgBox("", MsgBoxStyle.Critical, "")
                 ahfj.Dispose()
                 Exit Sub
@@ -1647,7 +1647,7 @@ Partial Public Class MISULIST
                 config.xSMS메시지.Add(New String() {ahfj.fpS.Cells(행번호, 0).Text, ahfj.fpS.Cells(행번호, 1).Text, ahfj.fpS.Cells(행번호, 2).Text, ahfj.fpS.Cells(행번호, 3).Text, ahfj.fpS.Cells(행번호, 4).Text, ahfj.fpS.Cells(행번호, 5).Text, "", ""})
             Next 행번호
             config.xSMS연동금지 = False
-        ElseIf ahbf Then
+        ElseIf 디엠라벨출력 Then
             config.x외부거래처연동금지 = True
             config.x외부거래처코드 = New ArrayList
             For 행번호 = 0 To ahfj.fpS.RowCount - 1

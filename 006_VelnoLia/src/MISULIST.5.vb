@@ -208,7 +208,7 @@ Partial Public Class MISULIST
 			lb전체출력.Visible = False
 		End If
 	End Sub
-	Private Sub MISULIST_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+	Private Sub MISULIST_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		' Escape closes the form.
 		Dim Keycode As System.Windows.Forms.Keys = eventArgs.KeyCode
 		'ESC Key
@@ -302,7 +302,7 @@ Partial Public Class MISULIST
 	Private Sub bt디엠라벨로_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt디엠라벨로.Click
 		디엠라벨출력 = True
 		문자메시지출력 = False
-		bt프린트_Click(eventSender, eventArgs)
+		bt인쇄_Click(eventSender, eventArgs)
 	End Sub
 
 	''' <summary>
@@ -314,7 +314,7 @@ Partial Public Class MISULIST
 
 		문자메시지출력 = True
 		디엠라벨출력 = False
-		bt프린트_Click(eventSender, eventArgs)
+		bt인쇄_Click(eventSender, eventArgs)
 	End Sub
 
 	Private Sub bt전주_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt전주.Click

@@ -10,105 +10,104 @@ Partial Public Class MISULIST
     ''' This is an untyped Object array. Every element reaching it is boxed, so readers must cast it
     ''' back to the type that was stored.
     ''' </summary>
-    Private objValues() As Object
-    Private intIndex As Integer
-    Private strText1 As String
-    Private strText2 As String
-    Private strText3 As String
-    Private strText4 As String
-    Private strText5 As String
-    Private strText6 As String
-    Private strText7 As String
-    Private strText8 As String
+    Private agzb() As Object
+    Private agzc As Integer
+    Private agzd As String
+    Private agze As String
+    Private agzf As String
+    Private agzg As String
+    Private agzh As String
+    Private agzi As String
+    Private agzj As String
+    Private agzk As String
     ''' <summary>
     ''' In a VB.NET declaration with a comma list, every name takes the trailing type. So each of
     ''' these seven fields is an Integer that starts at 0.
     ''' </summary>
-    Private intValue1, intValue2, intValue3, intValue4, intValue5, intValue6, intValue7 As Integer
+    Private agzl, agzm, agzn, agzo, agzp, agzq, agzr As Integer
     ''' <summary>
     ''' Decimal keeps base-10 amounts exact. Sums of money therefore avoid the rounding drift of
     ''' Double. Like every Decimal field here, these start at 0 until assigned.
     ''' </summary>
-    Private decAmount1, decAmount2, decAmount3, decAmount4, decAmount5, decAmount6 As Decimal
-    Private intValue8, intValue9 As Integer
-    Private intValue10, intValue11, intValue12, intValue13 As Integer
+    Private agzs, agzt, agzu, agzv, agzw, agzx As Decimal
+    Private agzy, agzz As Integer
+    Private ahaa, ahab, ahac, ahad As Integer
     ''' <summary>
     ''' Boolean fields start as False. Any logic reading a flag before it is set sees False.
     ''' </summary>
-    Private blnFlag1 As Boolean
-    Private blnFlag2 As Boolean
+    Private ahae As Boolean
+    Private ahaf As Boolean
     ''' <summary>
     ''' A background thread may not touch the form's controls directly. Windows Forms requires
     ''' control access on the thread that created the handle, so any UI update from this thread has
     ''' to go through Invoke or BeginInvoke.
     ''' </summary>
-    Private workThread As System.Threading.Thread
-    Private intValue14 As Integer
-    Private blnFlag3 As Boolean
-    Private intValue15 As Integer
+    Private ahag As System.Threading.Thread
+    Private ahah As Integer
+    Private ahai As Boolean
+    Private ahaj As Integer
     ''' <summary>
     ''' This is typed as System.Array, so element type and rank are fixed only by whatever is
     ''' assigned. Reading it needs GetValue or a cast.
     ''' </summary>
-    Private arrData As System.Array
-    Private strText9 As String
-    Private strText10 As String
-    Private intValue16 As Integer
-    Private intValue17 As Integer
+    Private ahak As System.Array
+    Private ahal As String
+    Private aham As String
+    Private ahan As Integer
+    Private ahao As Integer
     ''' <summary>
     ''' String fields start as Nothing, not as an empty string. Code comparing or measuring them
     ''' must allow for Nothing.
     ''' </summary>
-    Private strText11 As String
-    Private strText12 As String
-    Private intValue18 As Integer
-    Private strText13 As String
-    Private strText14 As String
-    Private strText15 As String
-    Private strText16 As String
-    Private strText17 As String
+    Private ahap As String
+    Private ahaq As String
+    Private ahar As Integer
+    Private ahas As String
+    Private ahat As String
+    Private ahau As String
+    Private ahav As String
+    Private ahaw As String
     ''' <summary>
     ''' Both arrays stay Nothing until sized or assigned. Indexing them before that raises a
     ''' NullReferenceException.
     ''' </summary>
-    Private strItems() As String
-    Private intItems() As Integer
-    Private strText18 As String
-    Private strText19 As String
-    Private strText20 As String
-    Private strText21 As String
-    Private strText22 As String
-    Private blnFlag4 As Boolean
-    Private blnFlag5 As Boolean
-    Private blnFlag6 As Boolean
+    Private ahax() As String
+    Private ahay() As Integer
+    Private ahaz As String
+    Private ahba As String
+    Private ahbb As String
+    Private ahbc As String
+    Private ahbd As String
+    Private ahbe As Boolean
+    Private ahbf As Boolean
+    Private ahbg As Boolean
     ''' <summary>
     ''' Each declaration line shares one type across its whole comma list. Every amount from
-    ''' decAmount7 through decAmount45 is therefore a Decimal starting at 0.
+    ''' ahbh through ahct is therefore a Decimal starting at 0.
     ''' </summary>
-    Private decAmount7, decAmount8, decAmount9, decAmount10, decAmount11, decAmount12 As Decimal
-    Private decAmount13, decAmount14, decAmount15, decAmount16, decAmount17, decAmount18, decAmount19, decAmount20, decAmount21, decAmount22 As Decimal
-    Private decAmount23, decAmount24, decAmount25, decAmount26, decAmount27, decAmount28, decAmount29, decAmount30, decAmount31, decAmount32 As Decimal
-    Private decAmount33, decAmount34, decAmount35, decAmount36, decAmount37, decAmount38, decAmount39, decAmount40 As Decimal
-    Private decAmount41, decAmount42, decAmount43, decAmount44, decAmount45 As Decimal
-    Private strText23, strText24, strText25, strText26, strText27 As String
-    Private decAmount46, decAmount47, decAmount48, decAmount49, decAmount50, decAmount51, decAmount52, decAmount53, decAmount54, decAmount55 As Decimal
-    Private decAmount56, decAmount57, decAmount58, decAmount59, decAmount60, decAmount61, decAmount62 As Decimal
-    Private decAmount63, decAmount64, decAmount65, decAmount66, decAmount67, decAmount68, decAmount69, decAmount70, decAmount71, decAmount72 As Decimal
-    Private decAmount73, decAmount74, decAmount75, decAmount76, decAmount77, decAmount78, decAmount79, decAmount80, decAmount81, decAmount82 As Decimal
-    Private decAmount83, decAmount84, decAmount85, decAmount86, decAmount87, decAmount88, decAmount89, decAmount90, decAmount91, decAmount92 As Decimal
-    Private decAmount93 As Decimal
-    Private strText28, strText29, strText30, strText31, strText32, strText33, strText34, strText35, strText36, strText37 As String
-    Private intValue19 As Integer
-    Private decAmount94, decAmount95 As Decimal
+    Private ahbh, ahbi, ahbj, ahbk, ahbl, ahbm As Decimal
+    Private ahbn, ahbo, ahbp, ahbq, ahbr, ahbs, ahbt, ahbu, ahbv, ahbw As Decimal
+    Private ahbx, ahby, ahbz, ahca, ahcb, ahcc, ahcd, ahce, ahcf, ahcg As Decimal
+    Private ahch, ahci, ahcj, ahck, ahcl, ahcm, ahcn, ahco As Decimal
+    Private ahcp, ahcq, ahcr, ahcs, ahct As Decimal
+    Private ahcu, ahcv, ahcw, ahcx, ahcy As String
+    Private ahcz, ahda, ahdb, ahdc, ahdd, ahde, ahdf, ahdg, ahdh, ahdi As Decimal
+    Private ahdj, ahdk, ahdl, ahdm, ahdn, ahdo, ahdp As Decimal
+    Private ahdq, ahdr, ahds, ahdt, ahdu, ahdv, ahdw, ahdx, ahdy, ahdz As Decimal
+    Private ahea, aheb, ahec, ahed, ahee, ahef, aheg, aheh, ahei, ahej As Decimal
+    Private ahek, ahel, ahem, ahen, aheo, ahep, aheq, aher, ahes, ahet As Decimal
+    Private aheu As Decimal
+    Private ahev, ahew, ahex, ahey, ahez, ahfa, ahfb, ahfc, ahfd, ahfe As String
+    Private ahff As Integer
+    Private ahfg, ahfh As Decimal
     ''' <summary>
-    ''' Holds a reference to one IL91_BIGO2 instance. The field starts as Nothing until one is
-    ''' assigned.
+    ''' Holds one IL91_BIGO2 instance, created with the form, that each partner row decodes into.
     ''' </summary>
-    Private bigoForm As IL91_BIGO2
+    Private ahfi As New IL91_BIGO2
     ''' <summary>
     ''' Holds a reference to one frmPRINT instance. It also starts as Nothing.
     ''' </summary>
-    Private printForm As frmPRINT
+    Private ahfj As frmPRINT
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -190,12 +190,12 @@ Partial Public Class Main
   Public Args As String()
   Public NotifyIcon작업 As String
   ''' <summary>
-  ''' Controls belong to the UI thread, so code running on startThread must reach them through
+  ''' Controls belong to the UI thread, so code running on thread중계서버 must reach them through
   ''' Invoke or BeginInvoke. A Thread is a foreground thread unless IsBackground is set, and a
   ''' foreground thread keeps the process alive after the form closes.
   ''' </summary>
-  Private startThread As System.Threading.Thread
-  Private mainStartForm As MainStart
+  Private thread중계서버 As System.Threading.Thread
+  Private oMainStart As MainStart
   ''' <summary>
   ''' With VB's = operator a String that is Nothing compares equal to "", but calling a member such
   ''' as Length on it throws.
@@ -204,50 +204,50 @@ Partial Public Class Main
   Private workArgs As String()
   ''' <summary>
   ''' Each ArrayList stores its items as Object, so value types are boxed on Add and need a cast or
-  ''' conversion when read. ArrayList is not synchronized; if startThread and the UI thread use the
+  ''' conversion when read. ArrayList is not synchronized; if thread중계서버 and the UI thread use the
   ''' same list, access must be locked.
   ''' </summary>
-  Private list01 As ArrayList
-  Private list02 As ArrayList
-  Private list03 As ArrayList
-  Private list04 As ArrayList
-  Private list05 As ArrayList
-  Private list06 As ArrayList
-  Private list07 As ArrayList
-  Private list08 As ArrayList
-  Private list09 As ArrayList
-  Private list10 As ArrayList
-  Private list11 As ArrayList
-  Private list12 As ArrayList
-  Private list13 As ArrayList
-  Private list14 As ArrayList
-  Private list15 As ArrayList
-  Private list16 As ArrayList
-  Private list17 As ArrayList
-  Private list18 As ArrayList
-  Private list19 As ArrayList
-  Private list20 As ArrayList
-  Private list21 As ArrayList
-  Private list22 As ArrayList
-  Private list23 As ArrayList
-  Private list24 As ArrayList
-  Private list25 As ArrayList
-  Private list26 As ArrayList
-  Private list27 As ArrayList
-  Private list28 As ArrayList
+  Private afia As ArrayList
+  Private afib As ArrayList
+  Private afic As ArrayList
+  Private afid As ArrayList
+  Private afie As ArrayList
+  Private afif As ArrayList
+  Private afig As ArrayList
+  Private afih As ArrayList
+  Private afii As ArrayList
+  Private afij As ArrayList
+  Private afik As ArrayList
+  Private afil As ArrayList
+  Private afim As ArrayList
+  Private afin As ArrayList
+  Private afio As ArrayList
+  Private afip As ArrayList
+  Private afiq As ArrayList
+  Private afir As ArrayList
+  Private afis As ArrayList
+  Private afit As ArrayList
+  Private afiu As ArrayList
+  Private afiv As ArrayList
+  Private afiw As ArrayList
+  Private afix As ArrayList
+  Private afiy As ArrayList
+  Private afiz As ArrayList
+  Private afja As ArrayList
+  Private afjb As ArrayList
   ''' <summary>
   ''' Boolean fields start as False, so each flag reads False until code sets it.
   ''' </summary>
-  Private flag01 As Boolean
-  Private flag02 As Boolean
-  Private flag03 As Boolean
-  Private flag04 As Boolean
-  Private flag05 As Boolean
-  Private flag06 As Boolean
-  Private flag07 As Boolean
-  Private flag08 As Boolean
-  Private flag09 As Boolean
-  Private flag10 As Boolean
+  Private b단축키준비 As Boolean
+  Private bLogoutBusy As Boolean
+  Private is정상종료된거야 As Boolean
+  Private is중복실행체크스레드실행중 As Boolean
+  Private is최초쓰레드실행1회 As Boolean
+  Private is중계서버에서회사정보읽기스레드시작 As Boolean
+  Private x우라방자동실행 As Boolean
+  Private is최초일정표시체크중 As Boolean
+  Private is최초일정표시 As Boolean
+  Private is권한갱신중 As Boolean
   Private flag11 As Boolean
   Private flag12 As Boolean
   Private flag13 As Boolean
@@ -261,7 +261,7 @@ Partial Public Class Main
   ''' An Image is IDisposable and may be shown by several buttons at once; disposing it while a
   ''' button still displays it makes that button's later painting fail.
   ''' </summary>
-  Private buttonImage1 As System.Drawing.Image
+  Private afjs As System.Drawing.Image
   Private buttonImage2 As System.Drawing.Image
   ''' <summary>
   ''' Button arrays hold references to the live toolbar buttons, so setting a property through an

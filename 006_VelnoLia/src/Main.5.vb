@@ -305,8 +305,8 @@ Partial Public Class Main
 
     ''' <summary>
     ''' The layout string joins height and width through drSTR at width 4, then top and left at
-    ''' width 5. It is written only when it differs from sLayoutSaved. The config key comes from
-    ''' sLayoutKeys, indexed by the 메인로고 setting.
+    ''' width 5. It is written only when it differs from cfgS. The config key comes from
+    ''' str_FORMCFG, indexed by the 메인로고 setting.
     ''' </summary>
     Sub F환경저장()
         Me.Cursor = Cursors.WaitCursor
@@ -317,8 +317,8 @@ Partial Public Class Main
         s = s & drSTR(Me.Top, 5)
         s = s & drSTR(Me.Left, 5)
 
-        If sLayoutSaved <> s Then
-            cfg(sLayoutKeys(cfg숫자("MAIN로고시", "메인로고", "")), s)
+        If cfgS <> s Then
+            cfg(str_FORMCFG(cfg숫자("MAIN로고시", "메인로고", "")), s)
         End If
 
         Me.Cursor = Cursors.Arrow
@@ -469,29 +469,29 @@ Partial Public Class Main
             ctm메인화면전환0.Checked = True
         End If
 
-        imgAllInputIcon = bt전체입력.Image.Clone
+        afjs = bt전체입력.Image.Clone
 
         '아이콘 0(표준),1(2015) 저장.
-        btIcons표준 = New ToolStripButton() {bt전체입력, bt매출, bt매입, bt견적, bt거래처, bt품목, bt계산서, bt거래장,
+        afjt = New ToolStripButton() {bt전체입력, bt매출, bt매입, bt견적, bt거래처, bt품목, bt계산서, bt거래장,
             bt미수장, bt품목장, bt수불장, bt환경, bt일정, bt메신저, bt도움말, bt백업, bt충전, bt종료}
 
         ' The 2016 array lists its buttons in the same order as the standard array, so both sets
         ' share each index.
-        btIcons2016 = New ToolStripButton() {bt전체입력2016, bt매출2016, bt매입2016, bt견적2016, bt거래처2016, bt품목2016, bt계산서2016, bt거래장2016,
+        afju = New ToolStripButton() {bt전체입력2016, bt매출2016, bt매입2016, bt견적2016, bt거래처2016, bt품목2016, bt계산서2016, bt거래장2016,
             bt미수장2016, bt품목장2016, bt수불장2016, bt환경2016, bt일정2016, bt메신저2016, bt도움말2016, bt백업2016, bt충전2016, bt종료2016}
-        ' imgIcons표준 and sIconTexts표준 must hold at least as many slots as btIcons표준 (18). Each
+        ' afjv and afjw must hold at least as many slots as afjt (18). Each
         ' image is cloned, so later changes to the buttons leave the stored copies untouched.
-        For i As Integer = 0 To btIcons표준.Length - 1
-            imgIcons표준(i) = btIcons표준(i).Image.Clone
-            sIconTexts표준(i) = btIcons표준(i).Text
+        For i As Integer = 0 To afjt.Length - 1
+            afjv(i) = afjt(i).Image.Clone
+            afjw(i) = afjt(i).Text
         Next
 
 
         ' Only 한국어 and 영어 set the search hint text. Any other language leaves tb검색 as it was.
         Select Case config.x언어
             Case "한국어", "영어"
-                s검색안내 = "도움말및질문"
-                tb검색.Text = s검색안내
+                afjx = "도움말및질문"
+                tb검색.Text = afjx
         End Select
     End Sub
 End Class

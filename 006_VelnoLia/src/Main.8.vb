@@ -57,7 +57,7 @@ Partial Public Class Main
 
     End Sub
     ''' <summary>
-    ''' Every grouped menu handler below funnels into this method with its CommandName.
+    ''' Every grouped menu handler below funnels into this method with its Text.
     ''' MainMenuExcuter is therefore the single place where a command string becomes an action. The
     ''' wait cursor is shown only for the length of that call.
     ''' </summary>
@@ -67,30 +67,29 @@ Partial Public Class Main
         Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>
-    ''' sender is typed as Object, so CommandName is resolved late-bound at run time. Every menu
-    ''' item wired to this or any handler below must expose that property, or the call raises a
-    ''' run-time error.
+    ''' sender is typed as Object, so Text is resolved late-bound at run time. The Text that afkm
+    ''' sets from the Initial lists is the command that MainMenuExcuter looks up.
     ''' </summary>
     Private Sub Menu판매4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매4.Click, Menu판매8.Click, Menu판매10.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu고객1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu고객1.Click, Menu고객2.Click, Menu고객4.Click, Menu고객3.Click, Menu고객8.Click, Menu고객7.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
     Private Sub Menu재고_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu재고1.Click, Menu재고5.Click, Menu재고6.Click, Menu재고7.Click, Menu재고8.Click, Menu재고2.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
     Private Sub Menu원장_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu원장1.Click, Menu원장3.Click, Menu원장4.Click, Menu원장6.Click, Menu원장7.Click, Menu원장8.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu어음_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu어음1.Click, Menu어음2.Click, Menu어음3.Click, Menu어음4.Click, Menu어음5.Click, Menu어음6.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu기타_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu기타1.Click, Menu기타3.Click, Menu기타2.Click, Menu기타4.Click, Menu기타7.Click, Menu기타8.Click, Menu기타9.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     ''' <summary>
@@ -102,76 +101,76 @@ Partial Public Class Main
     End Sub
 
     Private Sub Menu판매1_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매1_1.Click, Menu판매1_2.Click, Menu판매1_3.Click, Menu판매1_4.Click, Menu판매1_5.Click, Menu판매1_6.Click, Menu판매1_7.Click, Menu판매1_8.Click, Menu판매1_9.Click, Menu판매1_10.Click, Menu판매1_11.Click, Menu판매1_12.Click, Menu판매1_13.Click, Menu판매1_14.Click, Menu판매1_15.Click, Menu판매1_16.Click, Menu판매1_17.Click, Menu판매1_18.Click, Menu판매1_19.Click, Menu판매1_20.Click, Menu판매1_21.Click, Menu판매1_22.Click, Menu판매1_23.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu판매2_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매2_1.Click, Menu판매2_2.Click, Menu판매2_3.Click, Menu판매2_4.Click, Menu판매2_5.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
 
     Private Sub Menu판매3_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매3_1.Click, Menu판매3_2.Click, Menu판매3_3.Click, Menu판매3_4.Click, Menu판매3_5.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu판매5_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매5_1.Click, Menu판매5_2.Click, Menu판매5_3.Click, Menu판매5_4.Click, Menu판매5_5.Click, Menu판매5_6.Click, Menu판매5_7.Click, Menu판매5_8.Click, Menu판매5_9.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu판매6_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매6_1.Click, Menu판매6_2.Click, Menu판매6_3.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu판매7_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매7_1.Click, Menu판매7_2.Click, Menu판매7_3.Click, Menu판매7_4.Click, Menu판매7_5.Click, Menu판매7_6.Click, Menu판매7_7.Click, Menu판매7_8.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu판매9_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매9_1.Click, Menu판매9_2.Click, Menu판매9_3.Click, Menu판매9_4.Click, Menu판매9_5.Click, Menu판매9_6.Click, Menu판매9_7.Click, Menu판매9_8.Click, Menu판매9_9.Click, Menu판매9_10.Click, Menu판매9_11.Click, Menu판매9_12.Click, Menu판매9_13.Click, Menu판매9_14.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu고객5_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu고객5_1.Click, Menu고객5_2.Click, Menu고객5_3.Click, Menu고객5_4.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu고객6_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu고객6_1.Click, Menu고객6_2.Click, Menu고객6_3.Click, Menu고객6_4.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu고객9_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu고객9_1.Click, Menu고객9_2.Click, Menu고객9_3.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu재고3_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu재고3_1.Click, Menu재고3_2.Click, Menu재고3_3.Click, Menu재고3_5.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu원장2_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu원장2_1.Click, Menu원장2_2.Click, Menu원장2_3.Click, Menu원장2_4.Click, Menu원장2_5.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu원장5_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu원장5_1.Click, Menu원장5_2.Click, Menu원장5_3.Click, Menu원장5_4.Click, Menu원장5_5.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu원장9_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu원장9_1.Click, Menu원장9_2.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu원장10_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu원장10_1.Click, Menu원장10_2.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu재고4_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu재고4_1.Click, Menu재고4_2.Click, Menu재고4_3.Click, Menu재고4_4.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu재고9_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu재고9_1.Click, Menu재고9_2.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu재고10_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu재고10_1.Click, Menu재고10_2.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     ''' <summary>
@@ -200,11 +199,11 @@ Partial Public Class Main
     End Sub
 
     Private Sub Menu기타5_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu기타5_1.Click, Menu기타5_2.Click, Menu기타5_3.Click, Menu기타5_5.Click, Menu기타5_6.Click, Menu기타5_7.Click, Menu기타5_8.Click, Menu기타5_9.Click, Menu기타5_10.Click, Menu기타5_11.Click, Menu기타5_12.Click, Menu기타5_13.Click, Menu기타5_14.Click, Menu기타5_15.Click, Menu기타5_16.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     Private Sub Menu기타6_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu기타6_1.Click, Menu기타6_2.Click, Menu기타6_3.Click, Menu기타6_4.Click, Menu기타6_5.Click, Menu기타6_6.Click, Menu기타6_7.Click, Menu기타6_8.Click, Menu기타6_9.Click, Menu기타6_10.Click, Menu기타6_11.Click, Menu기타6_12.Click, Menu기타6_13.Click, Menu기타6_14.Click, Menu기타6_15.Click, Menu기타6_16.Click, Menu기타6_17.Click, Menu기타6_18.Click, Menu기타6_19.Click, Menu기타6_20.Click, Menu기타6_21.Click, Menu기타6_22.Click, Menu기타6_23.Click, Menu기타6_24.Click, Menu기타6_25.Click, Menu기타6_26.Click, Menu기타6_27.Click, Menu기타6_28.Click, Menu기타6_29.Click, Menu기타6_30.Click, Menu기타6_31.Click, Menu기타6_32.Click, Menu기타6_33.Click
-        MainMenuSender(sender.CommandName)
+        MainMenuSender(sender.Text)
     End Sub
 
     ''' <summary>

@@ -14,7 +14,6 @@ Imports System.Data
 Imports System.Data.OleDb
 Imports System.Data.Odbc
 
-Imports System.Data.SqlDbType
 Imports System.ServiceProcess
 Imports DzCfgWin.clsINI.clsINI
 
@@ -141,7 +140,7 @@ Partial Public Class Main
 
         If cfgLOGOUT_MIN >= 1 AndAlso cfgLOGOUT_MIN <= 999 Then
             If TimeSpan.FromSeconds(n로그아웃타이머).TotalMinutes >= cfgLOGOUT_MIN Then
-                Me.자동로그아웃()
+                Me.F로그아웃처리()
             End If
         End If
 
@@ -469,7 +468,7 @@ Partial Public Class Main
             is금일첫전자계산서수신체크스레드 = False
 
             If util.cfg숫자(Protect.Str(2735086), Protect.Str(2735108), "") = 0 Then
-                oThread전자계산서 = New Threading.Thread(AddressOf 전자계산서수신체크)
+                oThread전자계산서 = New Threading.Thread(AddressOf F전자계산서수신체크)
                 oThread전자계산서.Start()
             End If
 

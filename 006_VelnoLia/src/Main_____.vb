@@ -21,8 +21,8 @@ Partial Public Class Main
     ''' </summary>
     Private afjt() As System.Windows.Forms.ToolStripButton
     Private afju() As System.Windows.Forms.ToolStripButton
-    Private afjv() As System.Drawing.Image
-    Private afjw() As String
+    Private afjv(17) As System.Drawing.Image
+    Private afjw(17) As String
     ''' <summary>
     ''' Text placed in tb검색 in grey when the box is left empty. GotFocus, Click and TextChanged
     ''' strip it with util.STRT before they use the box text.

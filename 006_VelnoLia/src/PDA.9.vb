@@ -301,9 +301,6 @@ Partial Public Class PDA
 
   End Sub
 
-  Private Sub bt기초자료다운로드_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    Call F기초자료만들기()
-  End Sub
 
   Private Sub bt최종매출특별단가변환_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt최종매출특별단가변환.Click
     If util.MSGYESNO("최종매출특별단가변환 작업을 수행합니다.", "확인작업") = False Then

@@ -1,4 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class PicEdit
+    Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> Protected Overrides Sub Dispose(ByVal Disposing As Boolean)

@@ -9,13 +9,10 @@ Partial Public Class TGPR
     ''' GetSupplierCaption uses mSa for setting 5 and prefers mJi over mCust for setting 7;
     ''' ApplyPageTotals passes mCust, with mDate and mJunNo, to F금월수금누계 under setting 5.
     ''' </summary>
-    Public mCust As Integer, mSa As Integer, mJi As Integer
     ''' <summary>
     ''' These feed the caption in print settings 1, 4, 7 and 8; GetSupplierCaption may clear p대표비고2,
     ''' and because it is a public field the cleared value stays for later calls.
     ''' </summary>
-    Public p대표비고1 As String
-    Public p대표비고2 As String
     ''' <summary>
     ''' Passed unchanged as the second argument to every VatUtil.sv공급자대체 call in GetSupplierCaption.
     ''' </summary>

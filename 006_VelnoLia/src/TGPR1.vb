@@ -7,7 +7,6 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class TGPR
 	Inherits System.Windows.Forms.Form
 	
-	Public mJunNo As Integer
 	
 	''' <summary>
 	''' Only column 0 of each row is read, as text, to decide hFlag.

@@ -204,8 +204,9 @@ Partial Public Class TIOSHEET
     End Sub
 
     '토큰 인식기 리더기 사용시 닫는 이벤트
-    Private Sub TIOSHEET_Closing(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Closing happens only when aoep is set; otherwise this handler does nothing.
+    Private Sub TIOSHEET_Closing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ' Closing happens only when aoep is set; otherwise this handler does nothing. FormLoad sets
+        ' aoep when F전표보호 refuses the slip and leaves the close to this tick of Timer1.
         If aoep = True Then
             Me.Close()
         End If

@@ -33,6 +33,9 @@ Partial Public Class Tio전표찾기
         Dim seq As Integer
 
         Dim ma7 As Integer, ma2 As Integer, ma3 As Integer, ma9 As Integer
+        Dim da1 As OleDb.OleDbDataAdapter, cb As OleDb.OleDbCommandBuilder, dr1 As DataRow
+        Dim acmd As OleDb.OleDbCommand, bcmd As OleDb.OleDbCommand, ccmd As OleDb.OleDbCommand
+        Dim dt As DataTable, dt1 As DataTable, dt2 As DataTable, dt3 As DataTable, dt4 As DataTable, dt5 As DataTable, dt6 As DataTable, dt7 As DataTable, dt8 As DataTable
 
         bznox = "select * from 장려금파일  where mday like ? and mday=? and jun_no=" & junNo
         da1 = New OleDb.OleDbDataAdapter(bznox, cn1)

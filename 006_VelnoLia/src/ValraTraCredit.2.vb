@@ -26,7 +26,7 @@ Partial Public Class ValraTraCredit
     ''' Saves the window geometry before the form closes. It then asks the user to confirm if edits
     ''' are pending and the close is a cancel.
     ''' </summary>
-    Private Sub ValraTraCredit_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ValraTraCredit_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restoring the normal state first makes Height, Width, Top and Left record the normal
         ' bounds instead of minimized or maximized ones.
         WindowState = FormWindowState.Normal
@@ -65,7 +65,7 @@ Partial Public Class ValraTraCredit
         End Select
     End Sub
 
-    Private Sub ValraTraCredit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ValraTraCredit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'defaultstyle에 lock 속성을 바꿔준다
         '해더부분 안보이게해준다
         fpS.DefaultStyle.Locked = True

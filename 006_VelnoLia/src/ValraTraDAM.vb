@@ -21,17 +21,7 @@ Partial Public Class ValraTraDAM
     '필수 구성 요소입니다.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents fp As FarPoint.Win.Spread.FpSpread
-    Friend WithEvents fpS As FarPoint.Win.Spread.SheetView
-    Friend WithEvents bt인쇄 As System.Windows.Forms.Button
-    Friend WithEvents bt취소 As System.Windows.Forms.Button
-    Friend WithEvents bt항목추가 As System.Windows.Forms.Button
-    Friend WithEvents bt수정 As System.Windows.Forms.Button
-    Friend WithEvents bt삭제 As System.Windows.Forms.Button
 
-    '메인에서 전달된 인수
-    Public dt거래처 As DataTable
-    Public pWORK As String
 
     ''' <summary>
     ''' All four strings start as Nothing, not as empty strings, until they are assigned.

@@ -18,6 +18,8 @@ Partial Public Class WS_EOrder
     Private asig As Integer
     Private asih As Cfps
     Private asii As New Dr_Web
+    Private Const errLEAD As String = "ERROR"
+    Private Const chrTAB As String = vbTab
 
     <WebMethod()> _
 Public Function HelloWorld() As String

@@ -209,6 +209,22 @@ Partial Public Class XBROW
     End Sub
 
     ''' <summary>
+    ''' The add handler hands the search text to the add routine of WORK; each routine appends the
+    ''' entry, opens its editor and reloads the list on OK.
+    ''' </summary>
+    Public Sub bt항목추가_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt항목추가.Click
+        If Not bt항목추가.Enabled Then Exit Sub
+        Cursor = Cursors.WaitCursor
+        Select Case WORK
+            Case "거래처" : F거래처추가()
+            Case "사원" : F사원추가()
+            Case "명함" : F명함추가()
+        End Select
+        FpItem.Focus()
+        Cursor = Cursors.Arrow
+    End Sub
+
+    ''' <summary>
     ''' The edit handler resets the cursor and leaves at once when atga is set, the grid is
     ''' empty or the button is disabled.
     ''' </summary>

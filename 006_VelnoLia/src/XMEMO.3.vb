@@ -14,13 +14,13 @@ Partial Public Class XMEMO
     ''' Closing never ends the form: it restores normal size, hides the window, shows the tray icon
     ''' and cancels the close, so the window stays alive and can be shown again from the tray.
     ''' </summary>
-    Private Sub XMEMO_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub XMEMO_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.WindowState = FormWindowState.Normal
         Me.Hide()
         NotifyIcon1.Visible() = True
         e.Cancel = True
     End Sub
-    Private Sub XMEMO_Activated(sender As Object, e As System.EventArgs)
+    Private Sub XMEMO_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
 
         Me.Focus()
 
@@ -31,7 +31,7 @@ Partial Public Class XMEMO
     ''' is applied, since column widths are set on the defined columns, and the timer starts only
     ''' after the grids are filled.
     ''' </summary>
-    Private Sub XMEMO_Load(sender As Object, e As System.EventArgs)
+    Private Sub XMEMO_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         atyi()
         Me.KeyPreview = True        ''엔터키 다음칸 가능
         XNotifyIcon.Add(NotifyIcon1)
@@ -46,12 +46,12 @@ Partial Public Class XMEMO
         ' The auto-start box is checked only when the stored setting equals exactly 1, so any
         ' other value, including a missing one, leaves it unchecked.
         ck자동실행.Checked = cfg숫자("XMEMO_관련", "부팅후자동실행", "") = 1
-        ' One connection is opened for both the connected-user load and the atxd call, then closed
+        ' One connection is opened for both the connected-user load and the XMEMO개인조회 call, then closed
         ' before the timer starts.
         Dim SVccc1 As New OleDb.OleDbConnection(ConnStr)
         SVccc1.Open()
         XMEMO_dt접속자set(SVccc1)
-        atxd(SVccc1, "")
+        XMEMO개인조회(SVccc1, "")
         SVccc1.Close()
 
 
@@ -62,6 +62,15 @@ Partial Public Class XMEMO
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' Sets the config key (atwm) and the default layout (atwl) that XMEMO_폼조정_일반 reads: the
+    ''' designed top, left (4 characters each), width and height (5 each), with no column widths.
+    ''' </summary>
+    Private Sub atyi()
+        Me.atwm = "XMEMO_폼조정"
+        Me.atwl = Format(Me.Top, "0000") & Format(Me.Left, "0000") & Format(Me.Width, "00000") & Format(Me.Height, "00000")
+    End Sub
 
 #Region "접속자"
     ''' <summary>

@@ -78,7 +78,7 @@ Partial Public Class XMEMO
 
         ' The list reload runs on the still-open connection, which is closed only after it
         ' returns.
-        atxd(CONN, "")
+        XMEMO개인조회(CONN, "")
         CONN.Close()
     End Sub
 
@@ -105,7 +105,7 @@ Partial Public Class XMEMO
     End Sub
 
     Private Sub atxo(ByVal a As Object, ByVal b As EventArgs) Handles bt읽기.Click
-        atxd(Nothing, "")
+        XMEMO개인조회(Nothing, "")
     End Sub
 
     ''' <summary>
@@ -115,7 +115,7 @@ Partial Public Class XMEMO
     Private Sub atxp(ByVal a As Object, ByVal b As EventArgs) Handles tm_1sec갱신요청.Tick
         If Not config.xXMEMOS갱신요청 Then Exit Sub
         config.xXMEMOS갱신요청 = False
-        atxd(Nothing, "")
+        XMEMO개인조회(Nothing, "")
     End Sub
 
 
@@ -138,7 +138,7 @@ Partial Public Class XMEMO
             ' data instead of opening an editor.
             If Not chkAutokey(c답변, False) Then
                 MsgBox("본문 번호가 지정되지 않아, 등록할 수 없습니다." & Chr(13) & Chr(13) & "서버 재기동 후 다시 시도하기 바랍니다.")
-                atxd(Nothing, "")
+                XMEMO개인조회(Nothing, "")
                 Exit Sub
             End If
 

@@ -328,7 +328,7 @@ Partial Public Class XMEMO
         atxs(sender, e)
     End Sub
     ''' <summary>
-    ''' A memo whose 아이디 is the current user goes to atxk; a memo from anyone else goes to atxq.
+    ''' A memo whose 아이디 is the current user goes to bt수정_Click; a memo from anyone else goes to atxq.
     ''' </summary>
     Private Sub atxy(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp개인메모.CellDoubleClick
         If Fps개인메모.RowCount = 0 Then Exit Sub
@@ -336,7 +336,7 @@ Partial Public Class XMEMO
         Dim drid As String = Fps개인메모.Cells(i, atws.pos("아이디", True, True)).Text
 
         If drid = xID Then
-            atxk(sender, e)
+            bt수정_Click(sender, e)
         Else
             atxq(sender, e)
         End If

@@ -100,7 +100,7 @@ Public Class XORDERedit
         If config.cfgFCOLOR = 0 Then
             Me.BackColor = System.Drawing.SystemColors.Control
         Else
-            Me.BackColor = config.cfg메뉴바탕색()
+            Me.BackColor = config.cfg메뉴바탕색
             F버튼색상처리(Me.BackColor, bt저장, bt취소)
         End If
 

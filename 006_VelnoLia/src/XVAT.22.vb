@@ -285,9 +285,10 @@ Partial Public Class XVAT
     End Sub
 
     ''' <summary>
-    ''' Any exception from avof is swallowed, so closing a combo never raises an error.
+    ''' Any exception from avof is swallowed, so closing a combo or changing its choice never
+    ''' raises an error.
     ''' </summary>
-    Private Sub Fp매출_ComboCloseUp(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles Fp매출.ComboCloseUp
+    Private Sub Fp매출_ComboCloseUp(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles Fp매출.ComboCloseUp, Fp매출.ComboSelChange
         Try
             avof()
         Catch ex As Exception
@@ -359,6 +360,13 @@ Partial Public Class XVAT
     End Sub
 
     Private Sub Fp매출_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fp매출.TextChanged
+    End Sub
+
+    ''' <summary>
+    ''' Entering a cell starts editing at once, as every key release in Fp매출_KeyUp does.
+    ''' </summary>
+    Private Sub Fp매출_EnterCell(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles Fp매출.EnterCell
+        Fp매출.EditMode = True
     End Sub
 
     Private Sub Fp매출_LeaveCell(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.LeaveCellEventArgs) Handles Fp매출.LeaveCell

@@ -9,14 +9,14 @@ Partial Public Class XVATedit
     ''' </summary>
     Dim avsa, avsc, avsd, avse As Decimal
     ''' <summary>
-    ''' Reset to False by Enter in tb거래처 just before avuh is called.
+    ''' Reset to False by Enter in tb거래처 just before bt거래처_Click is called.
     ''' </summary>
     Dim avsj As Boolean
     '----------------무인
     '--------------------
     ''' <summary>
     ''' Checked against the 영수/청구 sign rules and stored as k7 and k8; avud reads them right after
-    ''' calling avup.
+    ''' calling aVAT합계.
     ''' </summary>
     Dim avtd, avte As Decimal
     ''' <summary>
@@ -34,7 +34,7 @@ Partial Public Class XVATedit
         Dim 종목 As String
         Dim 순번 As Integer
 
-        avup(oFps)
+        aVAT합계(oFps)
         종목 = oFps.Cells(2, 20).Text
         '--------------------------------정합성 체크
         구분값 = drVAL(drLEFT(oFps.Cells(10, 25).Text, 1), True)
@@ -300,12 +300,12 @@ Partial Public Class XVATedit
     End Sub
 
     Private Sub tb거래처_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyDown
-        ' Handled = True stops the Enter key's default handling, and avsj is cleared before avuh
+        ' Handled = True stops the Enter key's default handling, and avsj is cleared before bt거래처_Click
         ' gets the same sender and event args.
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             avsj = False
-            avuh(sender, e)
+            bt거래처_Click(sender, e)
         End If
     End Sub
 End Class

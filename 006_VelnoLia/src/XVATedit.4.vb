@@ -98,8 +98,8 @@ Partial Public Class XVATedit
                         oFps.SetActiveCell(20, 5)
                     End If
             End Select
-            ' avup runs after every move within the item rows.
-            avup(oFps)
+            ' aVAT합계 runs after every move within the item rows.
+            aVAT합계(oFps)
             oFp.EditMode = 1
         Else
             ' Non-empty text in cell (2, 20) goes to AUTOIDCHECK and the active cell is left where
@@ -166,7 +166,7 @@ Partial Public Class XVATedit
     Private Sub TabControl1_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.TabIndexChanged
 
     End Sub
-    Private Sub XVATedit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub XVATedit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Select Case e.KeyCode
             ' Escape closes the form; F5 has no action.
             Case Keys.Escape : e.Handled = True : Me.Close()
@@ -263,7 +263,7 @@ Partial Public Class XVATedit
                 Exit Sub
             End If
         End If
-        Dim 구분 As String = drLEFT(Fp수정1S.Cells(10, 25).Text)
+        Dim 구분 As String = drLEFT(Fp수정1S.Cells(10, 25).Text, 1)
         구분 = StrIF(구분 = "", "세", 구분)
         Dim 거래일자 As String = Fp수정1S.Cells(10, 0).Text
         If 구분 <> "수" AndAlso tb당초승인번호1.Text.Trim.Length > 0 AndAlso tb당초승인번호1.Text.Trim.Length <> 24 Then
@@ -322,7 +322,7 @@ Partial Public Class XVATedit
         Return True
     End Function
     Private Sub bt저장후전자발행_수정2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장후전자발행_수정2.Click
-        Dim 구분1 As String = drLEFT(Fp수정1S.Cells(10, 25).Text)
+        Dim 구분1 As String = drLEFT(Fp수정1S.Cells(10, 25).Text, 1)
         Dim 거래일자1 As String = Fp수정1S.Cells(10, 0).Text
         구분1 = StrIF(구분1 = "", "수", 구분1)
 
@@ -331,7 +331,7 @@ Partial Public Class XVATedit
         End If
         If VatUtil.F전자계산서작성일자체크(거래일자1, 구분1, "") = False Then Exit Sub
         If F입력체크(Fp수정1S, "입력완료_수정1") = False Then Exit Sub
-        Dim 구분2 As String = drLEFT(Fp수정2S.Cells(10, 25).Text)
+        Dim 구분2 As String = drLEFT(Fp수정2S.Cells(10, 25).Text, 1)
         Dim 거래일자2 As String = Fp수정2S.Cells(10, 0).Text
         구분2 = StrIF(구분2 = "", "세", 구분2)
 

@@ -14,7 +14,7 @@ Partial Public Class XVATedit
 
     ''' <summary>
     ''' Clears a block of item cells on the second grid after a Yes answer, and hands cell
-    ''' leaving on either grid to sbe_fp_LeaveCell along with the active row. LeaveCell passes
+    ''' leaving on either grid to MOVE_DATA along with the active row. LeaveCell passes
     ''' the column being left, while a control-level Leave passes the sheet's active column.
     ''' avtg carries a pending write as row, column and text. When a grid loses focus, it
     ''' applies that write and empties avtg so the write happens once.
@@ -60,7 +60,7 @@ Partial Public Class XVATedit
         ' A negative active row means no row is active, so nothing is passed on.
         If prow < 0 Then Exit Sub
         ' Uses e.Column, the column being left, rather than the active column read above.
-        Call sbe_fp_LeaveCell(Fp수정1, Fp수정1S, prow, e.Column)
+        Call MOVE_DATA(Fp수정1, Fp수정1S, prow, e.Column)
     End Sub
 
 
@@ -69,7 +69,7 @@ Partial Public Class XVATedit
         prow = Fp수정2S.ActiveRowIndex
         pcol = Fp수정2S.ActiveColumnIndex
         If prow < 0 Then Exit Sub
-        Call sbe_fp_LeaveCell(Fp수정2, Fp수정2S, prow, e.Column)
+        Call MOVE_DATA(Fp수정2, Fp수정2S, prow, e.Column)
     End Sub
 
     Private Sub Fp수정1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fp수정1.Leave
@@ -77,7 +77,7 @@ Partial Public Class XVATedit
         prow = Fp수정1S.ActiveRowIndex
         pcol = Fp수정1S.ActiveColumnIndex
         If prow < 0 Then Exit Sub
-        Call sbe_fp_LeaveCell(Fp수정1, Fp수정1S, prow, pcol)
+        Call MOVE_DATA(Fp수정1, Fp수정1S, prow, pcol)
     End Sub
 
     Private Sub Fp수정2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fp수정2.Leave
@@ -85,7 +85,7 @@ Partial Public Class XVATedit
         prow = Fp수정2S.ActiveRowIndex
         pcol = Fp수정2S.ActiveColumnIndex
         If prow < 0 Then Exit Sub
-        Call sbe_fp_LeaveCell(Fp수정2, Fp수정2S, prow, pcol)
+        Call MOVE_DATA(Fp수정2, Fp수정2S, prow, pcol)
     End Sub
 
     Private Sub Fp수정1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fp수정1.LostFocus
@@ -104,6 +104,26 @@ Partial Public Class XVATedit
             Fp수정2S.Cells(CInt(avtg(0)), CInt(avtg(1))).Text = CStr(avtg(2))
             avtg = New Object() {}
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A choice made in a combo cell counts as an edit of that cell: MOVE_DATA reworks its item row
+    ''' and the totals of the grid it belongs to.
+    ''' </summary>
+    Private Sub Fp수정_ComboSelChange(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles Fp수정1.ComboSelChange, Fp수정2.ComboSelChange
+        If sender Is Fp수정1 Then
+            MOVE_DATA(Fp수정1, Fp수정1S, e.Row, e.Column)
+        Else
+            MOVE_DATA(Fp수정2, Fp수정2S, e.Row, e.Column)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Entering a cell starts editing at once, as every key release in Fp수정1_KeyUp and Fp수정2_KeyUp
+    ''' does.
+    ''' </summary>
+    Private Sub Fp수정_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles Fp수정1.EnterCell, Fp수정2.EnterCell
+        CType(sender, FarPoint.Win.Spread.FpSpread).EditMode = True
     End Sub
 
 #End Region

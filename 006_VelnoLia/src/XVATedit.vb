@@ -24,7 +24,7 @@ Partial Public Class XVATedit
     ''' Any DialogResult other than OK, including None, triggers the confirmation. Answering No
     ''' cancels the close and keeps the form open. An OK result closes without asking.
     ''' </summary>
-    Private Sub XVATedit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub XVATedit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Me.DialogResult <> Windows.Forms.DialogResult.OK Then
             If MsgBox("창을 닫으시겠습니까?", MsgBoxStyle.YesNo, "확인") = MsgBoxResult.No Then
                 e.Cancel = True
@@ -35,7 +35,7 @@ Partial Public Class XVATedit
     ''' <summary>
     ''' KeyPreview lets the form receive key events before the focused control does.
     ''' </summary>
-    Private Sub XVATedit_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub XVATedit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KeyPreview = True
         Me.Cursor = Cursors.WaitCursor
 
@@ -212,9 +212,16 @@ Partial Public Class XVATedit
                 sheet.Cells(13 + i, avta).Text = util.TRG(-금액, config.xxPICGUM, "-")
                 sheet.Cells(13 + i, avtb).Text = util.TRG(-세액, config.xxPICGUM, "-")
             Next i
-            ' avup runs only after all four rows hold their negated text.
-            avup(sheet)
+            ' aVAT합계 runs only after all four rows hold their negated text.
+            aVAT합계(sheet)
         End If
+    End Sub
+    ''' <summary>
+    ''' Grid line colours of the two sheets: red like the sheets' text.
+    ''' </summary>
+    Private Sub avvo()
+        avtu = System.Drawing.Color.Red
+        avtv = System.Drawing.Color.Red
     End Sub
     Private Sub 격자선색상설정(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal 색상 As System.Drawing.Color)
         ' Both grid directions use a flat line in the given colour.

@@ -263,9 +263,6 @@ Partial Public Class DB등록
 		tb구분.Text = config.GURARR(id)
 	End Sub
 
-	Private Sub rd신규_CheckedChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles rd신규.CheckedChanged
-		GrpDB등록.Visible = False
-	End Sub
 
 	Private Sub rd구DB선택_CheckedChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles rdDB등록.CheckedChanged
 		GrpDB등록.Visible = True

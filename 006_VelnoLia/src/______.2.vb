@@ -1,20 +1,8 @@
 Partial Public Class Desk서비스메신저
     Inherits System.Windows.Forms.Form
 
-    Dim hpj As Boolean
-    Dim hpk As Boolean
-    Dim hqk As fp유틸
     Dim hpy As Boolean
-    Dim hql As Integer
-    Dim hqm As Integer
-    Dim hqn As Integer
-    Dim hqq As String
-    Dim hqt As String
-    Dim hqv As String
-    Dim hqy As String
-    Dim hqz As String
     Dim hrc As String
-    Dim hrd As String
 
     ''' <summary>
     ''' Grid clicks route by column: the column positions come from hqk.pos with the header name, so

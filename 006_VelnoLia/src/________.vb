@@ -33,14 +33,14 @@ Public Class Desk전화상담가상수신
 
     ' This is a CallBack Function for local device to recieve broadcast messages sent by other devices
     Private Sub Hello_UDPReceiveCallBack(ByVal chk As System.IAsyncResult)
-        Dim ipAdd As IPAddress = IPAddress.Parse("127.0.0.1")
+        Dim ipAdd As IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
         Dim RemoteEP As IPEndPoint = New IPEndPoint(ipAdd, 15000)
 
         ' Completes the pending receive. The bytes are decoded as ASCII and shown under the
         ' current time.
         Dim data As Byte() = udpListen.EndReceive(chk, RemoteEP)
         Dim str As String = Encoding.ASCII.GetString(data)
-        lb수신.Text = TIME(False) & enter & str
+        lb수신.Text = TIME(False) & vbCrLf & str
         UDPHelloListner() ' to recursively call the Listen method
     End Sub
 
@@ -50,7 +50,7 @@ Public Class Program
     Public Shared Function Main(ByVal args() As String) As Integer
         Dim s As Socket = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
 
-        Dim BroadcastIP As IPAddress = IPAddress.Parse("127.0.0.1")
+        Dim BroadcastIP As IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
 
         Dim sendbuf As Byte() = Encoding.ASCII.GetBytes(args(0))
         Dim ep As IPEndPoint = New IPEndPoint(BroadcastIP, 11000)
@@ -65,7 +65,7 @@ End Class
 ''' </summary>
 Public Class UDPListener
     Public Shared Sub StartListener()
-        Dim BroadcastIP As IPAddress = IPAddress.Parse("127.0.0.1")
+        Dim BroadcastIP As IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
         Dim tF As Boolean = False
 
         Dim udpClient As UdpClient = New UdpClient(15000)

@@ -45,6 +45,8 @@ Public Class clsMiniPrinter
     Public Enum ePrintAlign As Byte
         Left = 0
         Right = 1
+        align_right = 1
+        Center = 2
     End Enum
 
     ''' <summary>

@@ -464,6 +464,8 @@ Public Class clsMiniPrtWin
         ''' </summary>
         Left
         Right
+        LeftAlign = Left
+        CenterAlign = 2
     End Enum
 
 End Class

@@ -81,7 +81,7 @@ Public Class fmChkPrtDeliveryWin
         If e.KeyChar = ControlChars.Cr Then
             btPrint.PerformClick()
             e.Handled = True
-        ElseIf e.KeyChar = ControlChars.Esc Then
+        ElseIf e.KeyChar = ChrW(Keys.Escape) Then
             btCancel.PerformClick()
             e.Handled = True
         End If

@@ -5,14 +5,12 @@ Imports System.IO
 Partial Public Class frmEDI
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Fp외부 As FarPoint.Win.Spread.FpSpread
     ''' <summary>
     ''' phw holds the background thread started after an Excel load; pit holds the issue-type code
     ''' for the scanner row being converted; pjm is False when pkc runs on that thread after an
     ''' Excel load and True when pkc runs directly after a scanner conversion.
     ''' </summary>
-    Dim phw As Thread, pit As Integer
-    Dim pjj As fp유틸, pjm As Boolean
+    Dim pit As Integer
 
     ''' <summary>
     ''' Loads an .xls file into the first sheet of Fp외부, keeps only that sheet, fixes column

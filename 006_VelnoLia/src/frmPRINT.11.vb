@@ -424,6 +424,40 @@ Partial Public Class frmPRINT
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Writes the sheets to Excel in the format checked under ctm엑셀포맷. The CSV item has no writer
+    ''' of its own here, so it gets the standard format.
+    ''' </summary>
+    Private Sub bt액셀출력_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt액셀출력.Click
+        If ctm수치포맷.Checked Then
+            qjt()
+        ElseIf ctm표준포맷2_xml엑셀.Checked Then
+            qjs()
+        ElseIf ctm엑셀원본포맷.Checked And is그대로찍기모드 Then
+            fpExcel그대로찍기()
+        ElseIf ctm엑셀원본포맷.Checked Then
+            fpExcel원본포맷(False)
+        ElseIf ctm엑셀원본포맷헤더.Checked Then
+            fpExcel원본포맷(True)
+        Else
+            fpExcel()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the page dialog with the margins the list is printed with (qid top, qie left, qif
+    ''' right and bottom); OK makes the chosen ones the margins of the next print.
+    ''' </summary>
+    Private Sub bt여백_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt여백.Click
+        PageDlg.PageSettings = New System.Drawing.Printing.PageSettings
+        PageDlg.PageSettings.Margins = New System.Drawing.Printing.Margins(qie, qif, qid, qif)
+        If PageDlg.ShowDialog() = DialogResult.OK Then
+            qid = PageDlg.PageSettings.Margins.Top
+            qie = PageDlg.PageSettings.Margins.Left
+            qif = PageDlg.PageSettings.Margins.Right
+        End If
+    End Sub
+
     '컨버터에서약식으로개발
     Public Sub converter정렬(ByVal Sort() As FarPoint.Win.Spread.SortInfo)
         Dim temp As FarPoint.Win.Spread.FpSpread

@@ -9,7 +9,7 @@ Partial Public Class frmPRINT
     ''' behave as one group. qin reads their Checked states each time a print job is prepared, so
     ''' changing a toggle affects only the next job.
     ''' </summary>
-    Friend WithEvents ctm행번호, ctm그리드, ctm컬러, ctm작게, ctm화면과같게, ctm크게, ctm격줄, ctm아주작게, ctm가로인쇄, ctm가운데정렬인쇄, ctm자동항목조정, ctm폭동기 As MenuItem
+    Friend WithEvents ctm행번호 As MenuItem
     ''' <summary>
     ''' qiv, qiy and qiz write Orientation, ShowRowHeaders and ShowColor into this object, so it
     ''' must be assigned before any of those menu items can be clicked.

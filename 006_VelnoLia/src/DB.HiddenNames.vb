@@ -1,0 +1,10 @@
+' The hidden-string runtime (stubs/HiddenStrings) under the names this class uses for it. Nothing here decodes anything.
+Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
+
+Partial Class DB등록
+    Private NotInheritable Class 주로컬데이타베이스관리
+        Public Shared Function 점검(ByVal n As Integer) As Boolean
+            Return Not HiddenRuntime.e6EgGHlmH(n)
+        End Function
+    End Class
+End Class

@@ -1,0 +1,10 @@
+' The hidden-string runtime (stubs/HiddenStrings) under the names this class uses for it. Nothing here decodes anything.
+Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
+
+Partial Class DeskAspPermit
+    Private NotInheritable Class drLQ
+        Public Class 보안
+            Inherits HiddenRuntime
+        End Class
+    End Class
+End Class

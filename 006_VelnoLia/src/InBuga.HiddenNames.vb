@@ -1,0 +1,13 @@
+' The hidden-string runtime (stubs/HiddenStrings) under the names this class uses for it. Nothing here decodes anything.
+Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
+
+Partial Class InBuga
+    Private NotInheritable Class FW
+        Public Shared Function S(ByVal n As Integer) As String
+            Return HiddenRuntime.eaFkVdCf4(n)
+        End Function
+        Public Shared Function D(ByVal n As Integer) As Boolean
+            Return HiddenRuntime.e6EgGHlmH(n)
+        End Function
+    End Class
+End Class

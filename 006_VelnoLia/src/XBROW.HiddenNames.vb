@@ -1,0 +1,8 @@
+' The hidden-string runtime (stubs/HiddenStrings) under the names this class uses for it. Nothing here decodes anything.
+Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
+
+Partial Class XBROW
+    Private Shared Function MsgCodeString(ByVal key As String) As String
+        Return HiddenRuntime.eaFkVdCf4(key)
+    End Function
+End Class

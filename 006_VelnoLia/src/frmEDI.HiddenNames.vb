@@ -1,0 +1,12 @@
+' The hidden-string runtime (stubs/HiddenStrings) under the names this class uses for it. Nothing here decodes anything.
+Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
+
+Partial Class frmEDI
+    Private NotInheritable Class KeyLock
+        Public NotInheritable Class key
+            Public Shared Function decrypt(ByVal n As Integer) As String
+                Return HiddenRuntime.eaFkVdCf4(n)
+            End Function
+        End Class
+    End Class
+End Class

@@ -1,0 +1,216 @@
+Imports System.Reflection
+Imports VelnoLia
+
+''' <summary>
+''' Issue 11: events that no code handled. Each screen is made the way the program makes it, shown
+''' (under Xvfb), and its events are raised the way the control raises them: a click, a key, a
+''' timer tick, a date change, a grid event.
+''' </summary>
+Public Class HandlersTests
+
+    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+
+    ''' <summary>What the control does when the user presses and lets go of a key, a tick comes or a menu opens.</summary>
+    Private Shared Sub Raise(ByVal c As Object, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, NP, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
+    End Sub
+
+    ''' <summary>Raises a grid event the way the grid raises it: through the event's own delegate.</summary>
+    Private Shared Sub RaiseGrid(ByVal fp As FarPoint.Win.Spread.FpSpread, ByVal name As String, ByVal e As EventArgs)
+        Dim d = CType(GetType(FarPoint.Win.Spread.FpSpread).GetField(name & "Event", NP).GetValue(fp), [Delegate])
+        If d IsNot Nothing Then d.DynamicInvoke(fp, e)
+    End Sub
+
+    Private Shared Function GridArgs(Of T)(ByVal ParamArray a() As Object) As T
+        Return CType(Activator.CreateInstance(GetType(T), NP, Nothing, a, Nothing), T)
+    End Function
+
+    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, NP).GetValue(o)
+    End Function
+
+    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
+        o.GetType().GetField(name, NP).SetValue(o, v)
+    End Sub
+
+    ''' <summary>
+    ''' The pickers keep the report's first and last day; a finished job (wcb) ends job mode on the
+    ''' next tick and opens its print form; Escape in a range box and the close button close the screen.
+    ''' </summary>
+    <Fact>
+    Public Sub ILGEPR_날짜_타이머_종료()
+        Dim f As ILGEPR = CType(menuGO.F폼객체("ILGEPR"), ILGEPR)
+        f.Show()
+        f.dt1.Value = New Date(2024, 3, 5)
+        f.dt2.Value = New Date(2024, 3, 9)
+        Assert.Equal(util.DTOC(New Date(2024, 3, 5), False, 0), f.MDAY1)
+        Assert.Equal(util.DTOC(New Date(2024, 3, 9), False, 0), Field(f, "wcd"))
+
+        Dim p As New frmPRINT
+        SetField(f, "wcv", p)
+        SetField(f, "wcb", True)
+        f.Timer1.Enabled = True : f.bt인쇄.Enabled = False
+        Raise(f.Timer1, "OnTick", EventArgs.Empty)
+        Assert.False(f.Timer1.Enabled)
+        Assert.True(f.bt인쇄.Enabled)
+        Assert.True(p.Visible)
+        p.Close()
+
+        Raise(f.tb거래처시작범위, "OnKeyUp", New KeyEventArgs(Keys.Escape))
+        Assert.True(f.IsDisposed)
+
+        Dim g As ILGEPR = CType(menuGO.F폼객체("ILGEPR"), ILGEPR)
+        g.Show()
+        g.bt종료.PerformClick()
+        Assert.True(g.IsDisposed)
+    End Sub
+
+    ''' <summary>
+    ''' Copying entries fills the copy buffer with both rows of each entry, and the list menu then
+    ''' offers paste and file writing.
+    ''' </summary>
+    <Fact>
+    Public Sub ILMAIN_복사읽기와_리스트메뉴()
+        Dim f As ILMAIN = CType(menuGO.F폼객체("ILMAIN"), ILMAIN)
+        f.Show()
+        Try
+            f.fpS.RowCount = 4
+            f.fpS.Cells(0, 0).Text = "첫줄1" : f.fpS.Cells(1, 0).Text = "첫줄2"
+            f.fpS.Cells(2, 0).Text = "둘째1" : f.fpS.Cells(3, 0).Text = "둘째2"
+            f.fpS.SetActiveCell(2, 0)
+            f.ctm복사읽기.Enabled = True
+
+            f.ctm복사읽기끝까지.PerformClick()
+            Dim wmc As ArrayList = CType(Field(f, "wmc"), ArrayList), wmd As ArrayList = CType(Field(f, "wmd"), ArrayList)
+            Assert.Equal(1, wmc.Count)
+            Assert.Equal("둘째1", wmc(0)(0))
+            Assert.Equal("둘째2", wmd(0)(0))
+
+            f.ctm복사읽기전체.PerformClick()
+            Assert.Equal(2, CType(Field(f, "wmc"), ArrayList).Count)
+
+            Raise(f.ct리스트, "OnPopup", EventArgs.Empty)
+            Assert.True(f.ctm붙여넣기.Enabled)
+            Assert.True(f.ctm화일쓰기.Enabled)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A slip refused while loading (aoep) is closed by the next tick, not during the load.
+    ''' </summary>
+    <Fact>
+    Public Sub TIOSHEET_거절된_전표는_다음_틱에_닫힌다()
+        Dim f As TIOSHEET = CType(menuGO.F폼객체("TIOSHEET", 1), TIOSHEET)
+        f.Show()
+        Raise(f.Timer1, "OnTick", EventArgs.Empty)
+        Assert.False(f.IsDisposed)
+        SetField(f, "aoep", True)
+        Raise(f.Timer1, "OnTick", EventArgs.Empty)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    ''' <summary>
+    ''' The add button opens the add routine of the list's kind: for cards the new card's editor,
+    ''' cancelled here, which takes the new card out again.
+    ''' </summary>
+    <Fact>
+    Public Sub XBROW_항목추가는_추가창을_연다()
+        Dim f As XBROW = CType(menuGO.F폼객체("XBROW", "명함", True), XBROW)
+        f.Show()
+        Try
+            f.WORK = "명함"
+            f.tb검색.Text = "추가시험"
+            f.bt항목추가.Enabled = True
+            Dim opened As Form = Nothing
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each o As Form In Application.OpenForms
+                                       If TypeOf o Is MemberGtNew AndAlso o.Modal Then
+                                           opened = o : t.Stop() : o.DialogResult = DialogResult.Cancel
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            f.bt항목추가.PerformClick()
+            t.Stop()
+            Assert.NotNull(opened)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Choosing a correction reason in the invoice grid turns the correction controls on for a reason
+    ''' and off for none; entering a cell starts editing.
+    ''' </summary>
+    <Fact>
+    Public Sub XVAT_수정사유_선택과_셀진입()
+        Dim f As XVAT = CType(menuGO.F폼객체("XVAT", 3), XVAT)
+        f.Show()
+        Try
+            f.FpS매출.Cells(10, 25).Text = "1 기재사항 착오"
+            RaiseGrid(f.Fp매출, "ComboSelChange", GridArgs(Of FarPoint.Win.Spread.EditorNotifyEventArgs)(f.FpS매출, 10, 25, Nothing))
+            Assert.True(f.tb당초승인번호.Enabled)
+            Assert.True(f.bt수정사유등록.Enabled)
+            f.FpS매출.Cells(10, 25).Text = ""
+            RaiseGrid(f.Fp매출, "ComboSelChange", GridArgs(Of FarPoint.Win.Spread.EditorNotifyEventArgs)(f.FpS매출, 10, 25, Nothing))
+            Assert.False(f.tb당초승인번호.Enabled)
+
+            f.Fp매출.EditMode = False
+            RaiseGrid(f.Fp매출, "EnterCell", GridArgs(Of FarPoint.Win.Spread.EnterCellEventArgs)(f.FpS매출, 13, 5))
+            Assert.True(f.Fp매출.EditMode)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A combo choice on an item row of either correction grid re-totals that grid; entering a cell
+    ''' starts editing.
+    ''' </summary>
+    <Fact>
+    Public Sub XVATedit_콤보선택은_합계를_다시낸다()
+        Dim f As New XVATedit
+        Try
+            Dim c공급 As Integer = CInt(Field(f, "mv공급가격열")), c구분 As Integer = CInt(Field(f, "mv매입매출열"))
+            For Each s In {f.Fp수정1S, f.Fp수정2S}
+                s.Cells(13, c공급).Value = 1000
+                s.Cells(14, c공급).Value = 2500
+            Next
+            RaiseGrid(f.Fp수정2, "ComboSelChange", GridArgs(Of FarPoint.Win.Spread.EditorNotifyEventArgs)(f.Fp수정2S, 13, c구분, Nothing))
+            Assert.Equal(util.TRG(3500, config.xxPICGUM), f.Fp수정2S.Cells(10, 4).Text)
+            Assert.NotEqual(util.TRG(3500, config.xxPICGUM), f.Fp수정1S.Cells(10, 4).Text)
+
+            f.Fp수정1.EditMode = False
+            RaiseGrid(f.Fp수정1, "EnterCell", GridArgs(Of FarPoint.Win.Spread.EnterCellEventArgs)(f.Fp수정1S, 13, 5))
+            Assert.True(f.Fp수정1.EditMode)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The Excel button writes the sheets in the checked format: with the original-format-with-header
+    ''' item a new Excel file appears in the Excel folder.
+    ''' </summary>
+    <Fact>
+    Public Sub frmPRINT_액셀출력은_엑셀파일을_쓴다()
+        Dim p As New frmPRINT
+        p.Show()
+        Try
+            p.fpS.RowCount = 1 : p.fpS.ColumnCount = 1
+            p.fpS.Cells(0, 0).Text = "출력시험"
+            p.ctm수치포맷.Checked = False : p.ctm표준포맷2_xml엑셀.Checked = False : p.ctm엑셀원본포맷.Checked = False
+            p.ctm엑셀원본포맷헤더.Checked = True
+            Dim dir As String = util.F엑셀파일저장폴더()
+            Dim before = IO.Directory.GetFiles(dir).Length
+            p.bt액셀출력.PerformClick()
+            Assert.True(IO.Directory.GetFiles(dir).Length > before)
+        Finally
+            p.Dispose()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,1 @@
+<%@ WebService Language="VB" Class="VelnoLia.WS_TioSeek, VelnoLia" %>
