@@ -56,16 +56,28 @@ Public Class frm양식변경
     ''' </summary>
     Dim CHANGED As Boolean              '자료변형여부
     '
+    ''' <summary>
+    ''' nWORK is the form number to open (SUBMENU index + 1). SUBMENU gets one entry per form number
+    ''' that FORM_Selected serves (1 to 66): the number and the form's saved title (FORM_Txx).
+    ''' </summary>
+    Public Sub New(ByVal nWORK As Integer)
+        InitializeComponent()
+        WORK = nWORK
+        ReDim SUBMENU(65)
+        For I As Integer = 1 To 66
+            SUBMENU(I - 1) = STRZERO(I, 2) & " " & cfgRead("FORM_T" + STRZERO(I, 2), "", "sysconfig").Trim
+        Next
+    End Sub
     Private Sub frm양식변경_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
     End Sub
-    Private Sub frm양식변경_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frm양식변경_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' 확인 saves first, which clears the flag, so it closes without this question; 취소 or Escape
         ' after unsaved edits asks.
         If CHANGED AndAlso MsgBox("변경된 내용이 저장되지 않았습니다. 그래도 종료하시겠습니까?", MsgBoxStyle.YesNo, "종료확인") = MsgBoxResult.No Then
             e.Cancel = True
         End If
     End Sub
-    Private Sub frm양식변경_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frm양식변경_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' cfgFCOLOR 0 selects the dark skins and the system background. Any other value uses the
         ' yellow skins and the configured background, and recolours the buttons to match.
         If cfgFCOLOR = 0 Then
@@ -843,7 +855,7 @@ Public Class frm양식변경
         Next I
         ini.ap.Update(ini.dt)
     End Sub
-    Private Sub frm양식변경_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm양식변경_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             ' Escape closes the form through FormClosing and its unsaved-changes prompt.
             Case Keys.Escape

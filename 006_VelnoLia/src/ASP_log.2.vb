@@ -1,5 +1,10 @@
 Partial Class ASP_log
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     ''' <summary>
     ''' ON is True when the form runs in the program, False while the Windows Forms designer hosts it.
     ''' </summary>

@@ -35,63 +35,63 @@ Partial Public Class BARCODE
                     ' The grid grows by one row and every write below goes to that new last row.
                     fpS.RowCount += 1
                     행 = fpS.RowCount - 1
-                    fpS.Cells(행, fp.pos("", True, True)).Value = False
-                    fpS.Cells(행, fp.pos("", True, True)).Text = CStr(dr(""))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = CStr(dr(""))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = CStr(dr("") & "" & dr(""))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = CStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Value = False
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = CStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = CStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = CStr(dr("") & "" & dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = CStr(dr(""))
                     ' The value goes through util.소수올림 before util.TRA formats it.
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(util.소수올림(CDec(dr(""))), "", "", -1, -1)
-                    fpS.Cells(행, fp.pos("", True, True)).Text = CStr(dr(""))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = CStr(dr(""))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.NullToStr(dr(""))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.NullToStr(dr(""))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.NullToStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(util.소수올림(CDec(dr(""))), "", "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = CStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = CStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.NullToStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.NullToStr(dr(""))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.NullToStr(dr(""))
                     ' The word-wrap cell type is applied only when the checkbox is ticked;
                     ' otherwise the cell keeps its existing type.
                     If ck줄바꿈인식.Checked Then
-                        fpS.Cells(행, fp.pos("", True, True)).CellType = util_Farpoint.TxtCellWordwrap
+                        fpS.Cells(행, fp주유틸.pos("", True, True)).CellType = util_Farpoint.TxtCellWordwrap
                     End If
-                    fpS.Cells(행, fp.pos("", True, True)).Text = ""
-                    fpS.Cells(행, fp.pos("", True, True)).Text = ""
-                    fpS.Cells(행, fp.pos("", True, True)).Text = ""
-                    fpS.Cells(행, fp.pos("", True, True)).Text = ""
-                    fpS.Cells(행, fp.pos("", True, True)).Text = ""
-                    fpS.Cells(행, fp.pos("", True, True)).Text = ""
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.F바코드체크(CStr(dr("")))
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.F바코드체크(util.NullToStr(dr("")))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = ""
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = ""
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = ""
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = ""
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = ""
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = ""
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.F바코드체크(CStr(dr("")))
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.F바코드체크(util.NullToStr(dr("")))
                     ' xiValue3 picks the price source: 2 to 6 each have their own case, and 1 or
                     ' any other value falls to Case Else.
                     Select Case xiValue3
                         Case 2
-                            fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                            fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
                         Case 3
-                            fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                            fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
                         Case 4
-                            fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                            fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
                         Case 5
-                            fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                            fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
                         Case 6
-                            fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                            fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
                         Case Else
-                            fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                            fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
                     End Select
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICPR, "", -1, -1)
                     ' Reads a cell already filled above and multiplies it by 1.1, so a cell
                     ' holding 1000 gives 1100 before formatting with config.xxPICPR.
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(util.drVAL(fpS.Cells(행, fp.pos("", True, True)).Text, True) * 1.1), config.xxPICPR, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(util.drVAL(fpS.Cells(행, fp주유틸.pos("", True, True)).Text, True) * 1.1), config.xxPICPR, "", -1, -1)
                     ' The text is trimmed before it is appended to the prefix, so no surrounding
                     ' spaces are carried over.
-                    fpS.Cells(행, fp.pos("", True, True)).Text = "" & fpS.Cells(행, fp.pos("", True, True)).Text.Trim()
-                    fpS.Cells(행, fp.pos("", True, True)).Text = "" & fpS.Cells(행, fp.pos("", True, True)).Text.Trim()
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = "" & fpS.Cells(행, fp주유틸.pos("", True, True)).Text.Trim()
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = "" & fpS.Cells(행, fp주유틸.pos("", True, True)).Text.Trim()
                     ' This field is formatted with config.xxPICEA rather than config.xxPICPR,
                     ' unlike the price fields above.
-                    fpS.Cells(행, fp.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICEA, "", -1, -1)
+                    fpS.Cells(행, fp주유틸.pos("", True, True)).Text = util.TRA(CDec(dr("")), config.xxPICEA, "", -1, -1)
                     dr = Nothing
                 Next
             End If
@@ -111,7 +111,7 @@ Partial Public Class BARCODE
     ''' <summary>
     ''' Escape closes the form; every other key is ignored.
     ''' </summary>
-    Private Sub BARCODE_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub BARCODE_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

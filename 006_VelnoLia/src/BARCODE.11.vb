@@ -85,12 +85,12 @@ Partial Public Class BARCODE
                 For CC = 0 To fpS.RowCount - 1
                     ' The quantity in this grid cell is the value written by the quantity field
                     ' case below.
-                    tmpDATA = drVAL(fpS.Cells(CC, pos(gl(108830), True, True)).Text, True)
-                    sLINENO = drVAL(fpS.Cells(CC, pos(gl(108842), True, True)).Text, True)
+                    tmpDATA = drVAL(fpS.Cells(CC, fp주유틸.pos(gl(108830), True, True)).Text, True)
+                    sLINENO = drVAL(fpS.Cells(CC, fp주유틸.pos(gl(108842), True, True)).Text, True)
                     IDX = dvw1.Find(sLINENO)
                     ' A row is written only when its key exists in the view, its check cell is
                     ' True and its quantity is at least 1; otherwise no line is written for it.
-                    If IDX > -1 AndAlso fpS.Cells(CC, pos(gl(108854), True, True)).Value = True AndAlso tmpDATA >= 1 Then
+                    If IDX > -1 AndAlso fpS.Cells(CC, fp주유틸.pos(gl(108854), True, True)).Value = True AndAlso tmpDATA >= 1 Then
                         sTMP = ""
                         With dvw1.Item(IDX)
                             For ROW = 1 To FormLen

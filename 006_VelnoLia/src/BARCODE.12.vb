@@ -81,7 +81,7 @@ Partial Public Class BARCODE
         '---------------------------------------------
         PD1.al전체좌표 = al전체좌표
         PD1.a라벨내용 = a라벨내용
-        PD1.a사각형 = a사각형
+        PD1.a사각형 = p사각형
         PD1.p정렬 = p정렬
         PD1.n시작위치 = n시작위치
         PD1.p바코드좌우여백 = util.drVAL(tb바코드1왼쪽여백.Text, True)
@@ -92,7 +92,7 @@ Partial Public Class BARCODE
         PD1.oFont(4) = Fp바코드1S.Cells(3, 0).Font
         PD1.oFont(5) = Fp바코드1S.Cells(4, 0).Font
 
-        PD1.p라벨순번 = n라벨순번
+        PD1.p라벨순번 = p라벨순번
 
         ' Trailing spaces are trimmed from the configured name. The name is applied only when
         ' F프린터체크 accepts it; otherwise PD1 keeps its default printer settings.
@@ -212,7 +212,7 @@ Partial Public Class BARCODE
         '--------------------------------------
         PD1.is코드인쇄 = Me.ck바코드코드.Checked
         PD1.is수량단위인쇄 = Me.ck수량단위인쇄.Checked
-        PD1.p라벨순번 = n라벨순번
+        PD1.p라벨순번 = p라벨순번
         ' The printer is looked up per template first, for example key Barcode전송2 & "2" for
         ' template 2. A blank result falls back to the shared Barcode전송2 key.
         Dim f프린터 As String = cfgRead(constCFG.Barcode전송2 & cb바코드2_양식.SelectedIndex, "", "").TrimEnd()  '전용프린터명

@@ -20,7 +20,6 @@ Partial Public Class BARCODE
     ''' selects 일반저항성.
     ''' </summary>
     Private iTYP0 As Integer
-    Private fpUtil As fp유틸
     Private c지점 As C지점고정
 
     Private Sub bt개별검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt개별검색.Click
@@ -117,11 +116,11 @@ Partial Public Class BARCODE
             nROW = dt.DefaultView.Find(iITEM)
             If nROW > -1 Then
                 With dt.DefaultView.Item(nROW)
-                    fpS.Cells(nToRow, fpUtil.pos("선택", True, True)).Value = True
-                    fpS.Cells(nToRow, fpUtil.pos("약품코드", True, True)).Text = CStr((.Item("표준코드")))
-                    fpS.Cells(nToRow, fpUtil.pos("약품명", True, True)).Text = CStr(.Item("한글약명"))
-                    fpS.Cells(nToRow, fpUtil.pos("규격", True, True)).Text = CStr(.Item("단축규격") & " " & .Item("단위"))
-                    fpS.Cells(nToRow, fpUtil.pos("제약사", True, True)).Text = CStr(.Item("제약사"))
+                    fpS.Cells(nToRow, fp주유틸.pos("선택", True, True)).Value = True
+                    fpS.Cells(nToRow, fp주유틸.pos("약품코드", True, True)).Text = CStr((.Item("표준코드")))
+                    fpS.Cells(nToRow, fp주유틸.pos("약품명", True, True)).Text = CStr(.Item("한글약명"))
+                    fpS.Cells(nToRow, fp주유틸.pos("규격", True, True)).Text = CStr(.Item("단축규격") & " " & .Item("단위"))
+                    fpS.Cells(nToRow, fp주유틸.pos("제약사", True, True)).Text = CStr(.Item("제약사"))
                     ' The two fixed-quantity options never read stock; otherwise the quantity is
                     ' built from stock.
                     If rd기본수량1.Checked Then
@@ -159,62 +158,62 @@ Partial Public Class BARCODE
                     ' A zero or negative total still prints 1, so both the 0 option and missing
                     ' stock yield one label.
                     If dITEMEA > 0 Then
-                        fpS.Cells(nToRow, fpUtil.pos("지점재고", True, True)).Text = TRA(dITEMEA, , , -1, -1)
+                        fpS.Cells(nToRow, fp주유틸.pos("지점재고", True, True)).Text = TRA(dITEMEA, , , -1, -1)
                     Else
-                        fpS.Cells(nToRow, fpUtil.pos("지점재고", True, True)).Text = TRA(1, , , -1, -1)
+                        fpS.Cells(nToRow, fp주유틸.pos("지점재고", True, True)).Text = TRA(1, , , -1, -1)
                     End If
-                    fpS.Cells(nToRow, fpUtil.pos("약가", True, True)).Text = CStr(.Item("현재약가"))
-                    fpS.Cells(nToRow, fpUtil.pos("박스표준량", True, True)).Text = CStr(.Item("박스표준량"))
-                    fpS.Cells(nToRow, fpUtil.pos("매출세", True, True)).Text = CStr(.Item("매출세"))
-                    fpS.Cells(nToRow, fpUtil.pos("대체대분류", True, True)).Text = NullToStr(.Item("대체대분류"))
-                    fpS.Cells(nToRow, fpUtil.pos("대체중분류", True, True)).Text = NullToStr(.Item("대체중분류"))
-                    If ck줄바꿈인식.Checked Then fpS.Cells(nToRow, fpUtil.pos("대체중분류", True, True)).CellType = util_Farpoint.TxtCellWordwrap
-                    fpS.Cells(nToRow, fpUtil.pos("사업개시", True, True)).Text = ""
-                    fpS.Cells(nToRow, fpUtil.pos("관리수량", True, True)).Text = ""
-                    fpS.Cells(nToRow, fpUtil.pos("발주량", True, True)).Text = ""
-                    fpS.Cells(nToRow, fpUtil.pos("당해월", True, True)).Text = ""
-                    fpS.Cells(nToRow, fpUtil.pos("바코드날짜", True, True)).Text = ""
-                    fpS.Cells(nToRow, fpUtil.pos("비고", True, True)).Text = ""
+                    fpS.Cells(nToRow, fp주유틸.pos("약가", True, True)).Text = CStr(.Item("현재약가"))
+                    fpS.Cells(nToRow, fp주유틸.pos("박스표준량", True, True)).Text = CStr(.Item("박스표준량"))
+                    fpS.Cells(nToRow, fp주유틸.pos("매출세", True, True)).Text = CStr(.Item("매출세"))
+                    fpS.Cells(nToRow, fp주유틸.pos("대체대분류", True, True)).Text = NullToStr(.Item("대체대분류"))
+                    fpS.Cells(nToRow, fp주유틸.pos("대체중분류", True, True)).Text = NullToStr(.Item("대체중분류"))
+                    If ck줄바꿈인식.Checked Then fpS.Cells(nToRow, fp주유틸.pos("대체중분류", True, True)).CellType = util_Farpoint.TxtCellWordwrap
+                    fpS.Cells(nToRow, fp주유틸.pos("사업개시", True, True)).Text = ""
+                    fpS.Cells(nToRow, fp주유틸.pos("관리수량", True, True)).Text = ""
+                    fpS.Cells(nToRow, fp주유틸.pos("발주량", True, True)).Text = ""
+                    fpS.Cells(nToRow, fp주유틸.pos("당해월", True, True)).Text = ""
+                    fpS.Cells(nToRow, fp주유틸.pos("바코드날짜", True, True)).Text = ""
+                    fpS.Cells(nToRow, fp주유틸.pos("비고", True, True)).Text = ""
                     ' The standard code and the HIGHLIGHT키 value are each passed through the
                     ' barcode check, and its result is shown in the validity columns.
-                    fpS.Cells(nToRow, fpUtil.pos("바코드유효성", True, True)).Text = util.F바코드체크(CStr(.Item("표준코드")))
-                    fpS.Cells(nToRow, fpUtil.pos("바코드일련번호", True, True)).Text = util.F바코드체크(NullToStr(.Item("HIGHLIGHT키")))
-                    fpS.Cells(nToRow, fpUtil.pos("명칭바코드", True, True)).Text = NullToStr(.Item("일련번호"))
-                    fpS.Cells(nToRow, fpUtil.pos("효능", True, True)).Text = NullToStr(.Item("효능"))
+                    fpS.Cells(nToRow, fp주유틸.pos("바코드유효성", True, True)).Text = util.F바코드체크(CStr(.Item("표준코드")))
+                    fpS.Cells(nToRow, fp주유틸.pos("바코드일련번호", True, True)).Text = util.F바코드체크(NullToStr(.Item("HIGHLIGHT키")))
+                    fpS.Cells(nToRow, fp주유틸.pos("명칭바코드", True, True)).Text = NullToStr(.Item("일련번호"))
+                    fpS.Cells(nToRow, fp주유틸.pos("효능", True, True)).Text = NullToStr(.Item("효능"))
                     ' Each price tier is formatted and trimmed, then prefixed with its full-width
                     ' letter A to F.
-                    fpS.Cells(nToRow, fpUtil.pos("신제품", True, True)).Text = "Ａ" & TRA(.Item("신제품"), config.xxPICPR, , -1, -1).Trim
-                    fpS.Cells(nToRow, fpUtil.pos("슈퍼", True, True)).Text = "Ｂ" & TRA(.Item("슈퍼"), config.xxPICPR, , -1, -1).Trim
-                    fpS.Cells(nToRow, fpUtil.pos("멤버", True, True)).Text = "Ｃ" & TRA(.Item("멤버"), config.xxPICPR, , -1, -1).Trim
-                    fpS.Cells(nToRow, fpUtil.pos("가족", True, True)).Text = "Ｄ" & TRA(.Item("가족"), config.xxPICPR, , -1, -1).Trim
-                    fpS.Cells(nToRow, fpUtil.pos("다이어트", True, True)).Text = "Ｅ" & TRA(.Item("다이어트"), config.xxPICPR, , -1, -1).Trim
-                    fpS.Cells(nToRow, fpUtil.pos("특가", True, True)).Text = "Ｆ" & TRA(.Item("특가"), config.xxPICPR, , -1, -1).Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("신제품", True, True)).Text = "Ａ" & TRA(.Item("신제품"), config.xxPICPR, , -1, -1).Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("슈퍼", True, True)).Text = "Ｂ" & TRA(.Item("슈퍼"), config.xxPICPR, , -1, -1).Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("멤버", True, True)).Text = "Ｃ" & TRA(.Item("멤버"), config.xxPICPR, , -1, -1).Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("가족", True, True)).Text = "Ｄ" & TRA(.Item("가족"), config.xxPICPR, , -1, -1).Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("다이어트", True, True)).Text = "Ｅ" & TRA(.Item("다이어트"), config.xxPICPR, , -1, -1).Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("특가", True, True)).Text = "Ｆ" & TRA(.Item("특가"), config.xxPICPR, , -1, -1).Trim
                     ' Only the one 저항성 column chosen by iTYP0 is written; the other 저항성 columns
                     ' keep whatever the row already held.
                     Select Case iTYP0
                         Case 2
-                            fpS.Cells(nToRow, fpUtil.pos("청소년저항성", True, True)).Text = TRA(.Item("청소년저항성"), config.xxPICPR, , -1, -1)
+                            fpS.Cells(nToRow, fp주유틸.pos("청소년저항성", True, True)).Text = TRA(.Item("청소년저항성"), config.xxPICPR, , -1, -1)
                         Case 3
-                            fpS.Cells(nToRow, fpUtil.pos("노인저항성", True, True)).Text = TRA(.Item("노인저항성"), config.xxPICPR, , -1, -1)
+                            fpS.Cells(nToRow, fp주유틸.pos("노인저항성", True, True)).Text = TRA(.Item("노인저항성"), config.xxPICPR, , -1, -1)
                         Case 4
-                            fpS.Cells(nToRow, fpUtil.pos("임산부저항성", True, True)).Text = TRA(.Item("임산부저항성"), config.xxPICPR, , -1, -1)
+                            fpS.Cells(nToRow, fp주유틸.pos("임산부저항성", True, True)).Text = TRA(.Item("임산부저항성"), config.xxPICPR, , -1, -1)
                         Case 5
-                            fpS.Cells(nToRow, fpUtil.pos("다이어트저항성", True, True)).Text = TRA(.Item("다이어트저항성"), config.xxPICPR, , -1, -1)
+                            fpS.Cells(nToRow, fp주유틸.pos("다이어트저항성", True, True)).Text = TRA(.Item("다이어트저항성"), config.xxPICPR, , -1, -1)
                         Case 6
-                            fpS.Cells(nToRow, fpUtil.pos("특수자저항성", True, True)).Text = TRA(.Item("특수자저항성"), config.xxPICPR, , -1, -1)
+                            fpS.Cells(nToRow, fp주유틸.pos("특수자저항성", True, True)).Text = TRA(.Item("특수자저항성"), config.xxPICPR, , -1, -1)
                         Case Else
-                            fpS.Cells(nToRow, fpUtil.pos("일반저항성", True, True)).Text = TRA(.Item("일반저항성"), config.xxPICPR, , -1, -1)
+                            fpS.Cells(nToRow, fp주유틸.pos("일반저항성", True, True)).Text = TRA(.Item("일반저항성"), config.xxPICPR, , -1, -1)
                     End Select
                     ' The value is read back from the C열 cell of the same row, parsed, and
                     ' multiplied by 1.1; for example, 1000 gives 1100.
-                    fpS.Cells(nToRow, fpUtil.pos("기존저항성", True, True)).Text = TRA(drVAL(fpS.Cells(nToRow, fpUtil.pos("C열", True, True)).Text, True) * 1.1, config.xxPICPR, , -1, -1)
+                    fpS.Cells(nToRow, fp주유틸.pos("기존저항성", True, True)).Text = TRA(drVAL(fpS.Cells(nToRow, fp주유틸.pos("C열", True, True)).Text, True) * 1.1, config.xxPICPR, , -1, -1)
                     ' Both codes are built from text already in the row, so "01" or "02" alone
                     ' results when the source cell is blank.
-                    fpS.Cells(nToRow, fpUtil.pos("상품명", True, True)).Text = "01" & fpS.Cells(nToRow, fpUtil.pos("B열", True, True)).Text.Trim
-                    fpS.Cells(nToRow, fpUtil.pos("상품유형", True, True)).Text = "02" & fpS.Cells(nToRow, fpUtil.pos("구분2", True, True)).Text.Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("상품명", True, True)).Text = "01" & fpS.Cells(nToRow, fp주유틸.pos("B열", True, True)).Text.Trim
+                    fpS.Cells(nToRow, fp주유틸.pos("상품유형", True, True)).Text = "02" & fpS.Cells(nToRow, fp주유틸.pos("구분2", True, True)).Text.Trim
 
                     ' 성분원가 is formatted with xxPICEA, while the price tiers above use xxPICPR.
-                    fpS.Cells(nToRow, fpUtil.pos("성분원가", True, True)).Text = TRA(.Item("성분원가"), config.xxPICEA, , -1, -1)
+                    fpS.Cells(nToRow, fp주유틸.pos("성분원가", True, True)).Text = TRA(.Item("성분원가"), config.xxPICEA, , -1, -1)
                     ' The row advances only when the drug was found, so found items fill
                     ' consecutive rows in selection order.
                     nToRow += 1
@@ -233,9 +232,9 @@ Partial Public Class BARCODE
         ' were not found. Unchecking applies the no-multi wrap type rather than plain text.
         For I = 0 To fpS.RowCount - 1
             If ck줄바꿈인식.Checked Then
-                fpS.Cells(I, fpUtil.pos("대체중분류", True, True)).CellType = util_Farpoint.TxtCellWordwrap
+                fpS.Cells(I, fp주유틸.pos("대체중분류", True, True)).CellType = util_Farpoint.TxtCellWordwrap
             Else
-                fpS.Cells(I, fpUtil.pos("대체중분류", True, True)).CellType = util_Farpoint.TxtCellWordwrapNoMulti
+                fpS.Cells(I, fp주유틸.pos("대체중분류", True, True)).CellType = util_Farpoint.TxtCellWordwrapNoMulti
             End If
 
         Next

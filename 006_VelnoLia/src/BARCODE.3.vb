@@ -13,7 +13,7 @@ Partial Public Class BARCODE
     ''' <summary>
     ''' Each spread control on the form is passed to releaseObject once the form has closed.
     ''' </summary>
-    Private Sub BARCODE_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub BARCODE_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         releaseObject(fp)
         releaseObject(Fp2)
         releaseObject(Fp거래)
@@ -24,7 +24,7 @@ Partial Public Class BARCODE
         releaseObject(Fp외부)
         releaseObject(Fp전체여백)
     End Sub
-    Private Sub BARCODE_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub BARCODE_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim aa As String = ""
         ' Geometry is stored as fixed-width text: height in positions 1–4, width in 5–8, top in
         ' 9–13 and left in 14–18; ass reads it back with the same offsets.
@@ -74,7 +74,7 @@ Partial Public Class BARCODE
         arc = SUBS(arb, 19) : If arc.Trim.Length = 0 Then arc = SUBS(aqz, 19)
 
     End Sub
-    Private Sub BARCODE_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub BARCODE_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Geometry is restored before any control is set up.
         ass()
         btcode39테스트.Visible = BooIF(config.xJIGWON = "ixnefen" Or config.xJIGWON = "solvenix", True, False)

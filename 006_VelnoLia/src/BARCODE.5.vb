@@ -87,7 +87,7 @@ Partial Public Class BARCODE
         pd.Fp바코드 = Fp전체여백
         pd.al전체좌표 = al전체좌표
         pd.a라벨내용 = a라벨내용
-        pd.a사각형 = a사각형
+        pd.a사각형 = p사각형
         pd.p정렬 = p정렬
         pd.n시작위치 = n시작위치
         ' The left margin is taken from the text box as an integer before the preview is built.
@@ -241,7 +241,7 @@ Partial Public Class BARCODE
     ''' Fills the print grid with one row per remembered code found in the query result. It also
     ''' picks the price column, derives price texts and runs the barcode check at the end.
     ''' </summary>
-    Private Sub F바코드데이터가져오기()
+    Private Sub atk()
         If Functions.잠금처리(496) = False Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor

@@ -4,6 +4,14 @@ Imports dz1
 
 Partial Public Class BARCODE
     Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Callers add item codes and quantities to the two lists right after New.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        al품목코드기억 = New ArrayList
+        al품목수량기억 = New ArrayList
+    End Sub
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -62,7 +70,7 @@ Partial Public Class BARCODE
     ''' </summary>
     Dim m정수1 As Integer
     Dim m정수2 As Integer
-    Dim m플래그 As Boolean
+    Dim is초기화완료 As Boolean
     ''' <summary>
     ''' Arrays declared without a size are Nothing until assigned or ReDim'd, so reading Length or
     ''' an element first throws a NullReferenceException.
@@ -76,9 +84,9 @@ Partial Public Class BARCODE
     ''' <summary>
     ''' Each fp유틸 field is Nothing until assigned.
     ''' </summary>
-    Dim mFp유틸1 As fp유틸
-    Dim mFp유틸2 As fp유틸
-    Dim mFp유틸3 As fp유틸
+    Dim fp주유틸 As fp유틸
+    Dim fp보조유틸 As fp유틸
+    Dim fp거래유틸 As fp유틸
     Dim m행번호1 As Integer
     Dim m행번호2 As Integer
     ''' <summary>

@@ -11,7 +11,7 @@ Partial Public Class BUGA
     ''' Becomes True only at the very end of BUGA_Load, after every control has been filled.
     ''' </summary>
     Dim s시작 As Boolean
-    Private Sub BUGA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BUGA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' If s권한처리 returns False, the form keeps its designer defaults and none of the setup below
         ' runs.
         If s권한처리(s권한, "") = False Then Exit Sub

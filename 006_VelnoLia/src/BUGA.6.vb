@@ -28,7 +28,7 @@ Partial Public Class BUGA
     ''' to a second frmPRINT in n건별폼 and folded back into one line per voucher. A bordered totals
     ''' line is appended and the sheet is shown.
     ''' </summary>
-    Private Sub 비쥬얼세무출력(ByVal SheetTag As frmPRINT)
+    Private Sub F강제발행(ByVal SheetTag As frmPRINT)
         ' Used only in simultaneous output. x종매출 is a running balance, y종매출 sums C2 of rows whose
         ' type field equals 2, and z종매출총계 sums C2 of all other rows. For example, C2 of 100 on an
         ' ordinary row followed by 30 on a type-2 row gives x=70, y=30 and z=100.

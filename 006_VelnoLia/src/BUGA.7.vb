@@ -18,7 +18,7 @@ Partial Public Class BUGA
     ''' one row per key change. An empty result stops with a message; otherwise a is shown, as an
     ''' MDI child when the preview setting is 0.
     ''' </summary>
-    Private Sub bev(ByVal a As frmPRINT)
+    Private Sub F거래처(ByVal a As frmPRINT)
         Dim geummae, napp, geumae, nppj As Decimal
         Dim gbJan, gbDr, gbCr, gbSu, gbGum, gbAmt As Decimal
         Dim gbCnt As Integer

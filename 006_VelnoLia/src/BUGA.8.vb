@@ -62,7 +62,7 @@ Partial Public Class BUGA
     End Sub
 
 
-    Private Sub bfc(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs)
+    Private Sub bfc(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             ' Escape closes the form; any other key is ignored.
             Case Keys.Escape : Me.Close()

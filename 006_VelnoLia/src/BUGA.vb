@@ -66,10 +66,10 @@ Partial Public Class BUGA
     ''' </summary>
     Public mCust As Integer
     Public mCustName As String
-    Private mText1 As String
-    Private mText2 As String
-    Private mValue1 As Integer
-    Private mValue2 As Integer
+    Private mFromDate As String
+    Private mToDate As String
+    Private nFromYY As Integer
+    Private nToYY As Integer
     Private mValue3 As Integer
     Private mValue4 As Integer
     ''' <summary>
@@ -84,8 +84,8 @@ Partial Public Class BUGA
     ''' mPrintForm1 and mPrintForm2 are two separate frmPRINT references, and both stay Nothing
     ''' until something assigns them.
     ''' </summary>
-    Private mPrintForm1 As frmPRINT
-    Private mPrintForm2 As frmPRINT
+    Private frm출력 As frmPRINT
+    Private n건별폼 As frmPRINT
     Private mDone As Boolean = False
 
     ''' <summary>

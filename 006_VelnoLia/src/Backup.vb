@@ -779,9 +779,9 @@ Public Class Backup
         End If
 
         If util.drRIGHT(lb백업폴더.Text, 1) = "\" Then
-            CdUnZipNET1.ZIPFile = lb백업폴더.Text & config.velnolia
+            CdUnZipNET1.ZIPFile = lb백업폴더.Text & "velnolia.zip"
         Else
-            CdUnZipNET1.ZIPFile = lb백업폴더.Text & "\" & config.velnolia
+            CdUnZipNET1.ZIPFile = lb백업폴더.Text & "\velnolia.zip"
         End If
         If IO.File.Exists(CdUnZipNET1.ZIPFile) = False Then
             MsgBox(CdUnZipNET1.ZIPFile & " 파일을 찾을수 없습니다.")

@@ -61,7 +61,7 @@ Partial Public Class BackupSQL
         tb암호확인.Visible = ck압축패스워드입력.Checked
         pn압축패스워드.Visible = ck압축패스워드입력.Checked
     End Sub
-    Private Sub BackupSQL_FormClosing(ByVal 보낸이 As Object, ByVal 인수 As FormClosingEventArgs)
+    Private Sub BackupSQL_FormClosing(ByVal 보낸이 As Object, ByVal 인수 As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Aborts the copy thread started by bt백업_Click if it exists, so a close mid-copy stops it.
         If aac IsNot Nothing Then aac.Abort()
 
@@ -104,7 +104,7 @@ Partial Public Class BackupSQL
         End Try
     End Sub
 
-    Private Sub F화면출력준비(ByVal 인수 As Object, ByVal e As EventArgs)
+    Private Sub F화면출력준비(ByVal 인수 As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' Emergency-restore mode skips the check; otherwise the form closes unless one of the two
         ' ChkPass checks passes.

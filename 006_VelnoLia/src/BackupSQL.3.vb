@@ -9,7 +9,7 @@ Partial Public Class BackupSQL
     ''' </summary>
     Private aad As Integer
 
-    Private Sub P1_BACKUP_DBNEW()
+    Private Sub 테이블CreateInsert()
         lb테이블.Text = ""
         lb퍼센트.Text = ""
         ' The bar ends at aaa.Count, one short of Maximum, so with 4 tables it stops at 80% before
@@ -159,7 +159,7 @@ Partial Public Class BackupSQL
                     ' A failed row is reported, and copying goes on with the next row; the flag
                     ' only triggers one message at the end.
                     err_YN = True
-                    F에러리포트("명칭: DBNEW > " & tname_SELECT & vbCrLf & "순번: " & j & vbCrLf & "오류키워드:" & EX.Message & vbCrLf & "sql:" & cmdINSERT.CommandText, "", False)
+                    util.F에러리포트("명칭: DBNEW > " & tname_SELECT & vbCrLf & "순번: " & j & vbCrLf & "오류키워드:" & EX.Message & vbCrLf & "sql:" & cmdINSERT.CommandText, "", False)
                 End Try
 
                 aad = j + 1

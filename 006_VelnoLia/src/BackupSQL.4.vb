@@ -191,7 +191,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             Try
                 File.Delete(al(i))
             Catch ex As Exception
-                F에러리포트(ex.Message & "[" & al(i), "", False)
+                util.F에러리포트(ex.Message & "[" & al(i), "", False)
             End Try
         Next
 
@@ -251,7 +251,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
     ''' DBCreate.DBCreate1 builds the SQL from the caption, and STRT swaps the caption-based marker
     ''' for the table name. A failing statement throws and skips the remaining steps.
     ''' </summary>
-    Private Sub xDB생성후테이블생성()
+    Private Sub 백업화일생성()
         Dim cmd2003 As System.Data.OleDb.OleDbCommand
 
         aam = New System.Data.OleDb.OleDbConnection(zt)

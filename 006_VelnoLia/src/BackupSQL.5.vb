@@ -7,7 +7,7 @@ Partial Public Class BackupSQL
 
     ' ====== 인터페이스부분 =================================================
 
-    Private Sub BackupSQL_KeyDown(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs)
+    Private Sub BackupSQL_KeyDown(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             Case Keys.Escape : Me.Close()
         End Select
@@ -321,9 +321,9 @@ Partial Public Class BackupSQL
     End Sub
 
     ''' <summary>
-    ''' Unzip progress goes to pbarSUB, and aae is returned as the status flag each time.
+    ''' Zip and unzip progress goes to pbarSUB, and aae is returned as the status flag each time.
     ''' </summary>
-    Private Sub CDProgressCallBack(ByVal strFileName As String, _
+    Private Sub S묶음파일상태(ByVal strFileName As String, _
                                    ByVal iPercentProcessed As Integer, _
                                    ByRef lStatusFlag As Integer)
         pbarSUB.Value = iPercentProcessed

@@ -91,7 +91,7 @@ Partial Class BriveLix
     Friend WithEvents rd증감현황_지점 As System.Windows.Forms.RadioButton
     Friend WithEvents rd증감현황_부서 As System.Windows.Forms.RadioButton
 
-    Private mList1 As New System.Collections.ArrayList
+    Private adcm As New System.Collections.ArrayList
     Private mList2 As New System.Collections.ArrayList
     Private mBusy As Boolean = False
     Private mThread As System.Threading.Thread
@@ -107,7 +107,7 @@ Partial Class BriveLix
     Private mStr1 As String
     Private mStr2 As String
     Private mStr3 As String
-    Private mIdx1 As Integer
+    Private addt As Integer
     Private mIdx2 As Integer
     Private mIdx3 As Integer
     Private mIdx4 As Integer
@@ -121,7 +121,7 @@ Partial Class BriveLix
     Private mSum4 As Decimal
     Private mPage As Integer = 1
     Private mColWidths() As Integer
-    Private mColNames() As String
+    Private addp() As String
     Private mPrintForm As frmPRINT
     Private m지점고정 As New C지점고정
     Private mFilter As String = ""

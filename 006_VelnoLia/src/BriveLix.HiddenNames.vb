@@ -16,4 +16,5 @@ Partial Class BriveLix
             Return HiddenRuntime.eaFkVdCf4(n)
         End Function
     End Class
+    Private ReadOnly HAL_CENTER As String = HiddenRuntime.eaFkVdCf4("HAL_CENTER")
 End Class

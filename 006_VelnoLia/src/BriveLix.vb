@@ -11,7 +11,7 @@ Partial Public Class BriveLix
     ''' A running job's thread in adco is aborted on close so it does not outlive the form. Before
     ''' any job has started, adco is Nothing and closing does nothing extra.
     ''' </summary>
-    Private Sub BriveLix_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub BriveLix_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If adco IsNot Nothing Then
             adco.Abort()
         End If
@@ -24,7 +24,7 @@ Partial Public Class BriveLix
     ''' settings take effect from checkbox changes made after loading. Clearing every branch check
     ''' at load starts the screen with no branch selected.
     ''' </summary>
-    Private Sub BriveLix_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BriveLix_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ck오늘_CheckedChanged(sender, e)
         addr.F지점준비(Me.lst지점, Me.rd본사, Me.rd지점, Me.rd본지점, Me.Tab지점, Me.gb본지점선택)
         Me.Tab지점.SelectedIndex = 1

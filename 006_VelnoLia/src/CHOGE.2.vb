@@ -418,7 +418,7 @@ Partial Public Class CHOGE
                 If drAT(tb계정과목명.Text, STRT(bvc(i), "", ""), False) > 0 Then
                     ListView1.Items(i).Selected = True
                     ListView1.EnsureVisible(i)
-                    F現在選択した項目を表示して終了した時処理()
+                    ListView1내부(sender, e)
                     Exit For
                 End If
             Next
@@ -434,7 +434,7 @@ Partial Public Class CHOGE
                 If DATA = drVAL(ListView1.Items(i).SubItems(0).Text, True) Then
                     ListView1.Items(i).Selected = True
                     ListView1.EnsureVisible(i)
-                    F現在選択した項目を表示して終了した時処理()
+                    ListView1내부(sender, e)
                     Exit For
                 End If
             Next
@@ -450,7 +450,7 @@ Partial Public Class CHOGE
                 If drAT(tb계정코드.Text, bvc(i), False) > 0 Then
                     ListView1.Items(i).Selected = True
                     ListView1.EnsureVisible(i)
-                    F現在選択した項目を表示して終了した時処理()
+                    ListView1내부(sender, e)
                     Exit For
                 End If
             Next

@@ -4,7 +4,7 @@ Partial Public Class CHOGE
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills frm출력's spread with the ledger. It checks WOLGEMAGAM, then defines the columns and
+    ''' Fills o's spread with the ledger. It checks WOLGEMAGAM, then defines the columns and
     ''' computes the carried-forward balance. It loads the vouchers, then writes one row per
     ''' voucher, or one row per merged group when ck건별합산 is checked. It adds a totals row last,
     ''' and then either shows the preview or copies every cell's text into al일계표용리턴.
@@ -40,16 +40,16 @@ Partial Public Class CHOGE
         ' normal path closes it only after the last Fill.
         conn.Open()
         ' When WOLGEMAGAM returns False for MDAY1, the routine closes the connection and
-        ' leaves before frm출력 or its spread is touched.
+        ' leaves before o or its spread is touched.
         If Not WOLGEMAGAM(conn, MDAY1, False) Then
             conn.Close()
             Exit Sub
         End If
-        frm출력.c환경폭디폴트 = ""
-        frm출력.c환경폰트디폴트 = ""
-        frm출력.Title = frm출력.Text '업무명 출력
+        o.c환경폭디폴트 = ""
+        o.c환경폰트디폴트 = ""
+        o.Title = o.Text '업무명 출력
 
-        With frm출력
+        With o
             ' Each entry is a column caption, a format picture and an empty third field. The
             ' captions are the keys that .pos looks up when cells are written, and the
             ' xxPICGUM entries are the amount columns.
@@ -71,7 +71,7 @@ Partial Public Class CHOGE
         End With
 
         ' The subtitle joins the YEAR4 values of MDAY1 and MDAY2.
-        frm출력.SubTitle = New String() {YEAR4(MDAY1) & "년 " & YEAR4(MDAY2)}
+        o.SubTitle = New String() {YEAR4(MDAY1) & "년 " & YEAR4(MDAY2)}
 
         '이월잔액 구하기
         CMD = conn.CreateCommand()
@@ -102,7 +102,7 @@ Partial Public Class CHOGE
         dv_내자전표.Sort = "결의일자"
         Dim 정렬 As Integer()
 
-        정렬 = 정렬건번호구하기(conn)
+        정렬 = SUCHO_CHOGE_TSG(conn)
 
         '고유수입금액구하기
         QRY = "SELECT 수입부서코드, 건번호 FROM 수입원장 WHERE 결의일자>=#" & drLEFT(MDAY1, 2)
@@ -177,7 +177,7 @@ Partial Public Class CHOGE
         일누계 = 0
         ' Clears the spread and writes the carried-forward row first. 전일까지금액 then serves as
         ' the running balance for every later row.
-        With frm출력
+        With o
             .fpS.RowCount = 0
             .fpS.RowCount += 1
             출력행 = .fpS.RowCount - 1
@@ -350,7 +350,7 @@ Partial Public Class CHOGE
                 End If
             End If
             '▶내역 FP에 출력
-            With frm출력
+            With o
                 ' Each voucher, or each merged group, adds one spread row.
                 .fpS.RowCount += 1
                 출력행 = .fpS.RowCount - 1
@@ -436,7 +436,7 @@ Partial Public Class CHOGE
 
         ' The totals row has a top border across every column and shows 일계 as income and 일누계
         ' as expense.
-        With frm출력
+        With o
             .fpS.RowCount += 1
             출력행 = .fpS.RowCount - 1
             .fpS.Cells(출력행, 0, 출력행, .fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
@@ -446,7 +446,7 @@ Partial Public Class CHOGE
             .fpS.Cells(출력행, .pos("집행금액", True)).Text = TRG(일누계, xxPICGUM, "")
         End With
         Me.Cursor = Cursors.Arrow
-        ' In 일계표 mode frm출력 is never shown. The first entry is the array of column-header
+        ' In 일계표 mode o is never shown. The first entry is the array of column-header
         ' texts, followed by one array of cell texts per spread row, carried-forward and
         ' totals rows included.
         If is일계표용 Then
@@ -454,17 +454,17 @@ Partial Public Class CHOGE
 
             Dim arr As String() = New String() {}
 
-            For FF As Integer = 0 To frm출력.fpS.ColumnCount - 1
-                arrStrADD(arr, frm출력.fpS.ColumnHeader.Cells(0, FF).Text)
+            For FF As Integer = 0 To o.fpS.ColumnCount - 1
+                arrStrADD(arr, o.fpS.ColumnHeader.Cells(0, FF).Text)
             Next
 
             al일계표용리턴.Add(arr)
-            For MM As Integer = 0 To frm출력.fpS.RowCount - 1
+            For MM As Integer = 0 To o.fpS.RowCount - 1
 
                 arr = New String() {}
 
-                For FF As Integer = 0 To frm출력.fpS.ColumnCount - 1
-                    arrStrADD(arr, frm출력.fpS.Cells(MM, FF).Text)
+                For FF As Integer = 0 To o.fpS.ColumnCount - 1
+                    arrStrADD(arr, o.fpS.Cells(MM, FF).Text)
                 Next
 
                 al일계표용리턴.Add(arr)
@@ -473,9 +473,9 @@ Partial Public Class CHOGE
             ' When the setting is 0, the preview opens as an MDI child of n메인폼; otherwise it
             ' opens as its own window.
             If cfg숫자("고정사출력폼수정", "설정", "") = 0 Then
-                frm출력.MdiParent = n메인폼
+                o.MdiParent = n메인폼
             End If
-            frm출력.Show()
+            o.Show()
         End If
     End Sub
 

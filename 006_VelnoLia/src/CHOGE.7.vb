@@ -24,7 +24,7 @@ Partial Public Class CHOGE
 	''' to the covered or uncovered totals according to code_nal. It reads the fields buff1 and
 	''' buff2, so the caller must set them before each call.
 	''' </summary>
-	Private Sub after_print(ByVal code_nal As Integer, ByVal date1 As String, ByVal code_ked As Integer, ByVal num_b As Decimal, ByVal num_c As Decimal, ByVal num_d As Decimal, ByVal buff3 As String) '수가출력
+	Private Sub FCEACC(ByVal code_nal As Integer, ByVal date1 As String, ByVal code_ked As Integer, ByVal num_b As Decimal, ByVal num_c As Decimal, ByVal num_d As Decimal, ByVal buff3 As String) '수가출력
 		Dim code_buff As String
 		Dim num_b7100_Renamed As Decimal
 		Dim print_naeyoung, publicstr As String
@@ -109,7 +109,7 @@ Partial Public Class CHOGE
 	End Sub
 	
 	'UPGRADE_WARNING: 폼 이벤트 CHOGE.KeyDown에 새로운 동작이 포함되었습니다.
-	Private Sub CHOGE_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+	Private Sub CHOGE_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim KeyCode As System.Windows.Forms.Keys = eventArgs.KeyCode
         ' Escape is the only key handled; it closes the form.
         Select Case KeyCode

@@ -29,7 +29,7 @@ Partial Public Class CHUNGU
     ''' </summary>
     Private SameFrm As frmPRINT, mTbl거래원장 As DataTable, formShown As Boolean
 
-    Private Sub btClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub btClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
 
@@ -38,7 +38,7 @@ Partial Public Class CHUNGU
     ''' layout index, 3-4 the date display index, and 5, 6 and 7 one flag each. Positions 8-10 hold
     ''' the skip position, 11 to 14 one flag each, and 15-16 the item line count.
     ''' </summary>
-    Private Sub btClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub btClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If xpbase.Runtime.Guard(980) = False Then
             Return
         End If
@@ -74,7 +74,7 @@ Partial Public Class CHUNGU
 
     End Sub
 
-    Private Sub CHUNGU_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CHUNGU_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If xpbase.Runtime.Guard(984) Then
             Return
         End If

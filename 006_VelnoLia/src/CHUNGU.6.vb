@@ -9,7 +9,7 @@ Partial Public Class CHUNGU
     ''' the totals and balance rows to the last sheet, and shows the print form. Every early Return
     ''' restores the arrow cursor, and those after mConn.Open also close the connection.
     ''' </summary>
-    Private Sub us발행()
+    Private Sub F표준간결()
         Dim n순번 As Integer
         ' p폼ID is a two-dimensional table of field definitions. Its row is picked by the two-digit
         ' indexes in the layout string, and its columns 1, 2, 4 and 5 are copied into spFIELD

@@ -29,7 +29,7 @@ Partial Public Class CHUNGU
     Private cbl As FarPoint.Win.ComplexBorder
     Private cbo As FarPoint.Win.ComplexBorder
 
-    Private Sub CHUNGU_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CHUNGU_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

@@ -16,7 +16,7 @@ Partial Public Class CWeather직원업로드용
     ''' downloading otherwise, then fills cwi, cwt, cwu and cwv; returns False on any parse error or
     ''' when fewer than ten items arrive.
     ''' </summary>
-    Private Function RUN업로드Local서버_new2_old(ByVal DBX As OleDb.OleDbConnection, ByVal REGIONID As String) As Boolean
+    Private Function cxt(ByVal DBX As OleDb.OleDbConnection, ByVal REGIONID As String) As Boolean
         Dim dataNum As String
         Dim dataAqua As String
         Dim dataDate As String
@@ -33,7 +33,7 @@ Partial Public Class CWeather직원업로드용
         Dim vReginID() As Integer
         ' Element 0 becomes stnId and element 1 becomes regId in the request, so the returned
         ' array must hold at least two values.
-        vReginID = REGIONIDTOTMXY(REGIONID)
+        vReginID = cyc(REGIONID)
         str = "http://www.kma.go.kr/weather/forecast/mid-term-xml.jsp?stnId=" & vReginID(0) & "&regId=" & vReginID(1)
         GOODDATE = False
 
@@ -224,7 +224,7 @@ Partial Public Class CWeather직원업로드용
     ''' Reads the source rows from the host connection, then loads DBX's table through a
     ''' CommandBuilder so that Update can generate the insert and update commands.
     ''' </summary>
-    Private Sub RUN직원동기화(ByVal DBX As OleDb.OleDbConnection)
+    Private Sub cxx(ByVal DBX As OleDb.OleDbConnection)
         Dim SDA, DDA As OleDb.OleDbDataAdapter
         Dim DCB As OleDb.OleDbCommandBuilder
         Dim srcData As New DataTable

@@ -186,15 +186,11 @@ Partial Public Class CWeather직원업로드용
         Dim i As Integer = -1
         For 색번호 As Integer = 0 To Me.ar색.Count - 1
             If 색이름 = Me.ar색(색번호)(0) Then
-                빨주노파남보 = New Integer(1) {}
-                빨주노파남보(0) = Me.ar색(색번호)(1)
-                빨주노파남보(1) = Me.ar색(색번호)(2)
+                빨주노파남보 = New Integer() {Me.ar색(색번호)(1), Me.ar색(색번호)(2)}
                 Exit Function
             End If
         Next
-        빨주노파남보 = New Integer(1) {}
-        빨주노파남보(0) = 62
-        빨주노파남보(1) = 125
+        빨주노파남보 = New Integer() {62, 125}
     End Function
 
     ''' <summary>

@@ -300,4 +300,27 @@ Partial Public Class CWeather직원업로드용
 
         Return m전국날씨
     End Function
+
+    ''' <summary>
+    ''' Grid position of a region: items 1 and 2 of the first m지역목록 entry whose code matches, or
+    ''' 62 and 125 when none does (as CWeatherWeb고객용다운로드.F행인덱스).
+    ''' </summary>
+    Private Function cyc(ByVal 지역코드 As String) As Integer()
+        For i As Integer = 0 To m지역목록.Count - 1
+            If 지역코드 = m지역목록(i)(0) Then
+                Return New Integer() {m지역목록(i)(1), m지역목록(i)(2)}
+            End If
+        Next
+        Return New Integer() {62, 125}
+    End Function
+
+    ''' <summary>
+    ''' First and last day of the month that contains the given date, each as a yyyyMMdd number.
+    ''' </summary>
+    Private Function Y년M월_첫마지막_구하기(ByVal 기준일자 As String) As Integer()
+        Dim d As Date = util.CTOD(기준일자)
+        Dim 첫날 As New Date(d.Year, d.Month, 1)
+        Dim 마지막날 As Date = 첫날.AddMonths(1).AddDays(-1)
+        Return New Integer() {CInt(첫날.ToString("yyyyMMdd")), CInt(마지막날.ToString("yyyyMMdd"))}
+    End Function
 End Class

@@ -3,6 +3,7 @@
 Imports System
 Imports System.Data
 Imports System.Data.SqlClient
+Imports VelnoLia.card.KiccVCAT.VCATGlobals
 
 #End Region
 
@@ -51,7 +52,7 @@ Partial Public Class C카드단말기
     '' <summary> PROTOCOL 3 - 결제취소 데이터 만들기</summary>
     '' <remarks></remarks>
     ''
-    Private Function f결제확인() As String
+    Private Function ddg() As String
         Dim Temp_str As String
         Temp_str = ""
         Temp_str += GUBUN_schar '상태코드

@@ -1,4 +1,5 @@
 Imports VelnoLia.util
+Imports VelnoLia.card.KiccVCAT.VCATGlobals
 
 Partial Public Class C카드단말기
 
@@ -14,7 +15,7 @@ Partial Public Class C카드단말기
     ''' dcm() after every 51 rows. The card footer and the extra block follow the last row and are
     ''' optionally repeated as a second copy.
     ''' </summary>
-    Private Sub Print전표()
+    Private Sub cfg전표단말기2줄할인율()
         If 1=1 Then
             Dim i As Integer
             Dim iCnt As Integer

@@ -10,7 +10,7 @@ Partial Public Class C카드단말기
     ''' the Fps가상전표 item sheet and al미니프린터_인쇄정보. One OleDb connection serves the item, customer and
     ''' point reads.
     ''' </summary>
-    Private Sub mCARD_PRT()
+    Private Sub CARD_카드내역인쇄()
         Dim mComp, mMComp, mCardNo, mSeq, mSN, mOK_TM As String
         Dim strTERMI, strGAMANG As String
         Dim i As Integer

@@ -135,7 +135,7 @@ LABEL24:
             Dim 주문순번 As Decimal
             ' 주문순번 stays 0 unless 주문번호사용 is 1 and a Ta_주문 row is found. A zero value later forces
             ' VAT to 0 when 과세율 is set.
-            If xoff.m주문일자 <> "" AndAlso cfg숫자(CFG, 주문번호사용) = 1 Then '1=주문처리  검색table=Ta_주문
+            If xoff.m주문일자 <> "" AndAlso cfg숫자(CFG구역, 주문번호사용) = 1 Then '1=주문처리  검색table=Ta_주문
                 Dim ds_datatable As New DataTable
                 Dim 쿼리 = "SELECT 순번 FROM Ta_주문 WHERE 년도월=? and 일=? and 주문번호 = ?"
                 myRs = New OleDbDataAdapter(쿼리, conn)
@@ -222,8 +222,8 @@ LABEL24:
                             RetailPrice = drINT(vatamt9)
                         End If
                     Else
-                        RetailPrice = ROUND(vatamt9, Convert.ToInt32(cfg숫자(config.CFG,
-                                                                          config.Config환경버젼.금액표시자릿수) *
+                        RetailPrice = ROUND(vatamt9, Convert.ToInt32(cfg숫자(CFG구역,
+                                                                          금액표시자릿수키) *
                         -1))
                     End If
                 End If
@@ -239,7 +239,7 @@ LABEL24:
                    config.cfgFWORK = 14 AndAlso
                    재고수불량 > 0 AndAlso
                    item1.isLOT AndAlso
-                   cfg숫자(CFG, 제품에대한LOT관리) = 1 Then
+                   cfg숫자(CFG구역, 제품에대한LOT관리) = 1 Then
                     入庫行計算 = Convert.ToInt32(소수올림(WhJQty / 재고수불량))
                     입고량 = 재고수불량
                     ' Reserves the extra grid rows before EmptyRow hands them out.
@@ -257,7 +257,7 @@ LABEL24:
                     Dim empR = oTio.EmptyRow()
                     ' The 전표번호 combines the x가상시계 date, mJunNo padded to 4 digits and k padded to
                     ' 4 digits, so each split row of one line gets a distinct number.
-                    If item1.isLOT AndAlso cfg숫자(CFG, 제품에대한LOT관리) = 1 Then '입고는 LOT검색
+                    If item1.isLOT AndAlso cfg숫자(CFG구역, 제품에대한LOT관리) = 1 Then '입고는 LOT검색
                         oTio.fpS.Cells(empR, oTio.f.pos(전표번호, True)).Text = DTOC(x가상시계, True) &
                                                                             STRZERO(oTio.mJunNo, 4) & STRZERO(k, 4)  '02.07.17 k추가 입고행수 1에서 4자리
                     End If
@@ -338,7 +338,7 @@ LABEL24:
                     ' Both branches compute VAT the same way; the 과세율 branch also zeroes VAT when
                     ' no Ta_주문 순번 was found. Example: a supply of 3,700 with svFBUGA 0.1 and
                     ' svFBANOL ≤ 1 gives ROUND(370, 0) = 370.
-                    If cfg숫자(CFG, 과세율) = 0 Then
+                    If cfg숫자(CFG구역, 과세율) = 0 Then
                         If taxgubun = 1 Or taxgubun = 3 Or oTio.guraeVAT = 1 Then
                             vatRate = 0
                         Else

@@ -423,7 +423,7 @@ Partial Public Class CustTeltaDex
     Private Sub bt예금주_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt예금주.Click
         If X자동개인3(1284) = True Then
             ' cpp records when the request was launched.
-            cqt(True)
+            F시디회전(True)
             cpm = "레드"
             cpp = Now
 

@@ -154,7 +154,7 @@ Partial Public Class CustTeltaDex
             Return -1
         End Try
 
-        crm()
+        SetAldavel()
 
 
         ' This view keeps rows whose ACT_DATE differs from dt1, including the rows just inserted.

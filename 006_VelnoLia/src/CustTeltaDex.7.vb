@@ -251,7 +251,7 @@ Partial Public Class CustTeltaDex
                 fpS.Cells(i, 변경감지.pos("전표번호")).ForeColor = System.Drawing.SystemColors.ControlText
 
                 Dim sVALS As String = CStr(.Item("VALS"))
-                행값반영(fpS, i, sVALS)
+                ctb(fpS, i, sVALS)
             End With
         End If
         연결정리(CONN)
@@ -444,7 +444,7 @@ Partial Public Class CustTeltaDex
                 End If
 
                 행값 = CStr(.Item("VALS"))
-                행값반영(fpS, i, 행값)
+                ctb(fpS, i, 행값)
             End With
         End If
 

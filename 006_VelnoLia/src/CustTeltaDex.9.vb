@@ -115,7 +115,7 @@ Partial Public Class CustTeltaDex
             lb안내.Text = "찾기결과 자료가 없어요= " & b
         End If
         lb안내.ForeColor = Color.Blue
-        crm()
+        SetAldavel()
         Cursor = Cursors.Arrow
     End Sub
 

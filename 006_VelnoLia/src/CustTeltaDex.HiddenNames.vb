@@ -23,4 +23,11 @@ Partial Class CustTeltaDex
     Private Shared Function X자동개인3(ByVal n As Integer) As Boolean
         Return HiddenRuntime.e6EgGHlmH(n)
     End Function
+    ' Access checks under the names ctg and ctmJavaCheck use; like the runtime's guards they stop nothing.
+    Private Shared Function pker(ByVal key As String) As Boolean
+        Return Not HiddenRuntime.e6EgGHlmH(CInt(key))
+    End Function
+    Private Shared Function pkerCheck(ByVal n As Integer) As Integer
+        Return If(HiddenRuntime.e6EgGHlmH(n), 0, 1)
+    End Function
 End Class

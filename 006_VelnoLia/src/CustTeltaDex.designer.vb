@@ -84,14 +84,14 @@ Partial Class CustTeltaDex
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
     Friend WithEvents ctm도움말 As System.Windows.Forms.MenuItem
 
-    Private str값1 As String
+    Private cov As String
     Private str값2 As String
     Private str값3 As String
     Private str값4 As String
     Private str값5 As String
     Private int값1 As Integer
     Private str값6 As String
-    Private bln값1 As Boolean
+    Private cpc As Boolean
     Private lst값1 As System.Collections.Generic.List(Of String)
     Private lst값2 As System.Collections.Generic.List(Of String)
     Private str값7 As String
@@ -106,13 +106,13 @@ Partial Class CustTeltaDex
     Private dt시작시간 As DateTime
     Private dt종료시간 As DateTime
     Private ts경과시간 As TimeSpan
-    Private str값14 As String
-    Private str값15 As String
-    Private str값16 As String
-    Private str값17 As String
+    Private cpr As String
+    Private cps As String
+    Private cpt As String
+    Private cpu As String
     Private fpU As fp유틸
-    Private fpCopyU As fp유틸
-    Private fp가수금U As fp유틸
+    Private cpw As fp유틸
+    Private cpx As fp유틸
     Private bln값2 As Boolean
     Private bln값3 As Boolean
     Private dt조회시간 As DateTime

@@ -7,10 +7,11 @@ Imports FarPoint.Win.Spread
 Partial Public Class CustTeltaDex
     Inherits System.Windows.Forms.Form
 
-    Private Sub CustTeltaDex_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CustTeltaDex_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        F시작설정()
         If lormeLia.util.drRIGHT(Application.StartupPath, 1) = "\" Then cpb = Application.StartupPath Else cpb = Application.StartupPath & "\"
 
-        crf()
+        Form_Load()
 
         Dim SAVEPATH As String = cpb + "data\cginf_date.dat"
         MainUt.F유틸다운로드("http://download.example/util/pwedid.exe", 15872, False, "", False)
@@ -290,9 +291,9 @@ Partial Public Class CustTeltaDex
 
         Select Case cpm
             Case "계좌거래내역"
-                F리샘입출금내역(msg)
+                cri(msg)
             Case "예금주"
-                F리샘예금주(msg)
+                F예금주결과확인(msg)
         End Select
 
 
@@ -306,7 +307,7 @@ Partial Public Class CustTeltaDex
         Me.pb시디.Visible = as회전
     End Sub
 
-    Private Sub bt계좌거래내역_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt계좌거래내역.Click
+    Private Sub cqu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt계좌거래내역.Click
         cpo = Now
 
 

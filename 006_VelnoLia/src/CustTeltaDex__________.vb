@@ -29,7 +29,10 @@ Partial Public Class CustTeltaDex
 
 
 #Region "시작 설정 "
-    Private Sub CustTeltaDex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' The licence (VIP) check and the account settings; CustTeltaDex_Load runs this first.
+    ''' </summary>
+    Private Sub F시작설정()
         ' A True result ends the handler before the licence check, so no settings are read.
         If en.e6EgGHlmH(1248) = True Then Exit Sub
 
@@ -53,7 +56,7 @@ Partial Public Class CustTeltaDex
         cb조회계좌.Items.Clear() : cb조회계좌.Items.Add(str설정주소들) : cb조회계좌.SelectedIndex = 0
     End Sub
 
-    Private Sub CustTeltaDex_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub CustTeltaDex_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If en.e6EgGHlmH(1252) = True Then Exit Sub
 
         ' Returning to Normal first means Height, Width, Top and Left give the restored bounds,

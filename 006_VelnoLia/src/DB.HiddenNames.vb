@@ -2,6 +2,9 @@
 Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Class DB등록
+    Private Shared Function SR(ByVal n As Integer) As String
+        Return HiddenRuntime.eaFkVdCf4(n)
+    End Function
     Private NotInheritable Class 주로컬데이타베이스관리
         Public Shared Function 점검(ByVal n As Integer) As Boolean
             Return Not HiddenRuntime.e6EgGHlmH(n)

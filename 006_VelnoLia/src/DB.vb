@@ -483,4 +483,23 @@ alter database [" & EscapeIdentifier(dbName) & "] set recovery full with no_wait
             Throw ex
         End Try
     End Sub
+    ''' <summary>
+    ''' Lists the remote directory on the same FTP as UploadDbFile and tells whether a file of that
+    ''' name is already there; a directory that cannot be listed counts as not holding it.
+    ''' </summary>
+    Private Function FtpFileExists(ByVal ftpHost As String, ByVal remoteDir As String, ByVal remoteFile As String) As Boolean
+        Dim lirftp = New k_FTP()
+        Call lirftp.FTP_DB등록(ftpHost)
+        lirftp.ChangeDirectory(remoteDir)
+        Dim files() As String
+        Try
+            files = lirftp.GetFileList("")
+        Catch ex As System.Net.WebException
+            Return False
+        End Try
+        For Each f As String In files
+            If String.Compare(IO.Path.GetFileName(f.Trim), remoteFile, True) = 0 Then Return True
+        Next
+        Return False
+    End Function
 End Class

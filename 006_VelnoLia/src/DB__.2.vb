@@ -9,7 +9,7 @@ Partial Public Class DB등록
     ''' at the end of 거래처자료읽기 stores starting values by index in this same order, and each index
     ''' must point to the same control.
     ''' </summary>
-    Private Sub DB등록_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DB등록_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         arrID.Add(tb패스워드)
         arrID.Add(tbIDlocal)
         arrID.Add(tbDB이름local)
@@ -104,7 +104,7 @@ Partial Public Class DB등록
 
         Dim SELECTCMD As String = ""
         ' The ID stays empty unless the query below returns at least one row.
-        g_strHostMasterID = ""
+        dlo = ""
 
         '//한개도 없을경우 처리.
         tb특수업종웹아이디.Text = ""
@@ -139,12 +139,12 @@ Partial Public Class DB등록
             End With
         Next
 
-        ' When IDs exist, the first one in ID order is selected and becomes g_strHostMasterID.
+        ' When IDs exist, the first one in ID order is selected and becomes dlo.
         ' Otherwise the box is disabled and the master ID stays empty.
         If cb특수업종웹아이디.Items.Count > 0 Then
             cb특수업종웹아이디.Enabled = True
             cb특수업종웹아이디.SelectedIndex = 0
-            g_strHostMasterID = cb특수업종웹아이디.Text
+            dlo = cb특수업종웹아이디.Text
         Else
             cb특수업종웹아이디.Enabled = False
 

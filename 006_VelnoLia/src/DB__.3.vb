@@ -122,7 +122,7 @@ Partial Public Class DB등록
             Try
                 ' Both connection strings here are built from the old server, with the other three
                 ' arguments empty.
-                Call 쿼리실행(쿼리_SERVER_ROLE_로긴id_조회(tbDB이름수정전.Text), CStr(연결문자열(cbDB서버수정전.SelectedItem.ToString, "", "", "")))
+                Call ExecuteSql(쿼리_SERVER_ROLE_로긴id_조회(tbDB이름수정전.Text), CStr(GetConnectionString(cbDB서버수정전.SelectedItem.ToString, "", "", "")))
             Catch ex As Exception
                 MsgBox("쿼리_SERVER_ROLE_로긴id_조회 실패 : " & ex.ToString)
                 Throw ex
@@ -130,7 +130,7 @@ Partial Public Class DB등록
             End Try
 
             Try
-                Call 쿼리실행(쿼리_서버역할로긴id_조회(tbID수정전.Text), CStr(연결문자열(cbDB서버수정전.SelectedItem.ToString, "", "", "")))
+                Call ExecuteSql(쿼리_서버역할로긴id_조회(tbID수정전.Text), CStr(GetConnectionString(cbDB서버수정전.SelectedItem.ToString, "", "", "")))
             Catch ex As Exception
                 MsgBox("쿼리_서버역할로긴id_조회 실패 : " & ex.ToString)
                 Throw ex
@@ -142,7 +142,7 @@ Partial Public Class DB등록
             ' new ID takes its password from tbPWD수정후 in this step.
             If tbID수정전.Text <> tbID수정후.Text Then
                 Try
-                    Call 쿼리실행(sp_password_추가(tbID수정후.Text, tbPWD수정후.Text), CStr(연결문자열(tbDB이름수정후.Text, "", "", "")))
+                    Call ExecuteSql(sp_password_추가(tbID수정후.Text, tbPWD수정후.Text), CStr(GetConnectionString(tbDB이름수정후.Text, "", "", "")))
                 Catch ex As Exception
                     MsgBox("로그인 추가 실패 : " & ex.ToString)
                     ' A failure here or in the third step ends the handler, but a failure in the
@@ -151,13 +151,13 @@ Partial Public Class DB등록
                 End Try
 
                 Try
-                    Call 쿼리실행(sp_db유저_추가(tbDB이름수정후.Text, tbID수정후.Text), CStr(연결문자열(tbDB이름수정후.Text, "", "", "")))
+                    Call ExecuteSql(sp_db유저_추가(tbDB이름수정후.Text, tbID수정후.Text), CStr(GetConnectionString(tbDB이름수정후.Text, "", "", "")))
                 Catch ex As Exception
                     MsgBox("로그인 추가 실패 : " & ex.ToString)
                 End Try
 
                 Try
-                    Call 쿼리실행(쿼리_서버역할로긴id_조회(tbID수정전.Text), CStr(연결문자열(tbDB이름수정전.Text, "", "", "")))
+                    Call ExecuteSql(쿼리_서버역할로긴id_조회(tbID수정전.Text), CStr(GetConnectionString(tbDB이름수정전.Text, "", "", "")))
                 Catch ex As Exception
                     MsgBox("db_owner_role_해제 실패 : " & ex.ToString)
                     Exit Sub
@@ -166,7 +166,7 @@ Partial Public Class DB등록
             ElseIf tbPWD수정전.Text <> tbPWD수정후.Text Then
 
                 Try
-                    Call 쿼리실행(로그인_변경(tbID수정후.Text, tbPWD수정후.Text), CStr(연결문자열(cbDB서버수정후.SelectedItem.ToString(), "", "", "")))
+                    Call ExecuteSql(로그인_변경(tbID수정후.Text, tbPWD수정후.Text), CStr(GetConnectionString(cbDB서버수정후.SelectedItem.ToString(), "", "", "")))
                 Catch ex As Exception
                     MsgBox("사용자 비밀번호수정 실패 : " & ex.ToString)
                 End Try
@@ -198,14 +198,14 @@ Partial Public Class DB등록
 
                 Try
                     ' db_owner_role_해제 receives the new name, the old name and the new name again.
-                    Call 쿼리실행(db_owner_role_해제(tbDB이름수정후.Text, tbDB이름수정전.Text, tbDB이름수정후.Text), CStr(연결문자열(cbDB서버수정후.SelectedItem.ToString(), "", "", "")))
+                    Call ExecuteSql(db_owner_role_해제(tbDB이름수정후.Text, tbDB이름수정전.Text, tbDB이름수정후.Text), CStr(GetConnectionString(cbDB서버수정후.SelectedItem.ToString(), "", "", "")))
                 Catch ex As Exception
                     MsgBox("db_owner_role_해제 실패 : " & ex.ToString)
                     Throw ex
                 End Try
 
                 Try
-                    Call 쿼리실행(sp_db유저_추가(tbDB이름수정후.Text, tbID수정후.Text), CStr(연결문자열(cbDB서버수정후.SelectedItem.ToString(), "", "", "")))
+                    Call ExecuteSql(sp_db유저_추가(tbDB이름수정후.Text, tbID수정후.Text), CStr(GetConnectionString(cbDB서버수정후.SelectedItem.ToString(), "", "", "")))
                 Catch ex As Exception
                     MsgBox("db_owner_role_추가 실패 : " & ex.ToString)
                     Throw ex
@@ -214,7 +214,7 @@ Partial Public Class DB등록
                 Try
                     ' Connects to the old server from cbDB서버수정전, while the three steps before it
                     ' use the new one.
-                    Call 쿼리실행(쿼리_SERVER_ROLE_로긴id_조회(tbDB이름수정전.Text), CStr(연결문자열(cbDB서버수정전.SelectedItem.ToString, "", "", "")))
+                    Call ExecuteSql(쿼리_SERVER_ROLE_로긴id_조회(tbDB이름수정전.Text), CStr(GetConnectionString(cbDB서버수정전.SelectedItem.ToString, "", "", "")))
                 Catch ex As Exception
                     MsgBox("쿼리_서버역할로긴id_조회 실패 : " & ex.ToString)
                     Throw ex

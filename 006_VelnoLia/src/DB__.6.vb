@@ -211,9 +211,9 @@ Partial Public Class DB등록
 
 
     ''' <summary>
-    ''' Backs up the local database, hands a copy on with dqb, restores it with doz, runs dpg
-    ''' against the hosted server and checks the result with dqe. A failure in the first, second or
-    ''' last step is rethrown; a failure in doz only ends this method, and a failure in dpg only
+    ''' Backs up the local database, hands a copy on with UploadDbFile, restores it with doz, runs GetRestoreSql
+    ''' against the hosted server and checks the result with FtpFileExists. A failure in the first, second or
+    ''' last step is rethrown; a failure in doz only ends this method, and a failure in GetRestoreSql only
     ''' shows a message before carrying on.
     ''' </summary>
     Private Sub dow()
@@ -222,7 +222,7 @@ Partial Public Class DB등록
             ' The file name is the local database name, "_", the time as yyyy-MM-dd-HH-mm-ss-ffff,
             ' then ".bak". Now is read again in each step, so names built in different steps can
             ' differ.
-            dpn(dpe(tbDB이름local.Text, "C:\FTP\DrBackup\", tbDB이름local.Text & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-ffff") & ".bak"), dpb(tb서버이름local.Text, tbDB이름local.Text, tbIDlocal.Text, tb패스워드.Text))
+            ExecuteSql(GetBackupSql(tbDB이름local.Text, "C:\FTP\DrBackup\", tbDB이름local.Text & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-ffff") & ".bak"), GetConnectionString(tb서버이름local.Text, tbDB이름local.Text, tbIDlocal.Text, tb패스워드.Text))
         Catch ex As Exception
             MsgBox("백업 다운로드 안됐음 : " & ex.ToString)
             Throw ex
@@ -231,7 +231,7 @@ Partial Public Class DB등록
         Try
             ' SelectedItem.ToString throws when no server is selected; that exception is caught
             ' below and rethrown.
-            dqb(cb호스팅DB서버.SelectedItem.ToString(), "", _
+            UploadDbFile(cb호스팅DB서버.SelectedItem.ToString(), "", _
                          tb호스팅DB이름.Text & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-ffff") & ".bak", _
                          "RESTORE DATABASE [" + tbDB이름local.Text + "] FROM DISK = 'C:\Backup\" & Now.ToString("yyyy-MM-dd") & "'")
         Catch ex As Exception
@@ -251,13 +251,13 @@ Partial Public Class DB등록
 
         Try
 
-            dpn(dpg(tbDB이름local.Text, tb호스팅ID.Text), config.ConnStr(cb호스팅DB서버.Text))
+            ExecuteSql(GetRestoreSql(tbDB이름local.Text, tb호스팅ID.Text), config.ConnStr(cb호스팅DB서버.Text))
         Catch ex As Exception
             MsgBox("백업 업데이트 안됐음" & ex.ToString)
         End Try
         Try
-            ' A True result from dqe only shows a warning; the method still ends normally.
-            If dqe(cb호스팅DB서버.SelectedItem.ToString, "", tb호스팅DB이름.Text & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-ffff") & ".bak") Then
+            ' A True result from FtpFileExists only shows a warning; the method still ends normally.
+            If FtpFileExists(cb호스팅DB서버.SelectedItem.ToString, "", tb호스팅DB이름.Text & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-ffff") & ".bak") Then
                 MsgBox("서버에 반영되지않음 확인요망")
             End If
         Catch ex As Exception
@@ -299,7 +299,7 @@ Partial Public Class DB등록
         ' rethrown.
         Try
             ' SQL 서버의 백업 구현
-            dpn(dpe(strDB, strDIR, strfn), dpb(strSERVER, "", "dbAdmin", "<db-password>"))
+            ExecuteSql(GetBackupSql(strDB, strDIR, strfn), GetConnectionString(strSERVER, "", "dbAdmin", "<db-password>"))
         Catch ex As Exception
             MsgBox("dDB : " & ex.ToString)
             Throw ex
@@ -324,19 +324,19 @@ Partial Public Class DB등록
             ' empty result throws at Rows(0) and is rethrown below.
             If strLFN.Trim = "" Then
                 Dim mDT As New DataTable
-                dqa(strSERVER, strDIR & strfn).Fill(mDT)
+                GetTableAdapter(strSERVER, strDIR & strfn).Fill(mDT)
                 strLFN = mDT.Rows(0)("LastLFN").ToString
                 mDT.Dispose()
             End If
 
 
             '데이터 로드
-            dpn(dpf(strDB, strDIR, strfn, strLFN), dpb(strSERVER, "", "dbAdmin", "<db-password>"))
+            ExecuteSql(GetBackupAndShrinkSql(strDB, strDIR, strfn, strLFN), GetConnectionString(strSERVER, "", "dbAdmin", "<db-password>"))
 
             '로그 적용
-            If strLFN <> strDB Then dpn(dpl(strDB, strLFN, strDB), dpb(strSERVER, "", "dbAdmin", "<db-password>"))
+            If strLFN <> strDB Then ExecuteSql(GetDropIfExistsSql(strDB, strLFN, strDB), GetConnectionString(strSERVER, "", "dbAdmin", "<db-password>"))
         Catch ex As Exception
-            ' dpl runs only when strLFN differs from strDB; any failure in either step lands here.
+            ' GetDropIfExistsSql runs only when strLFN differs from strDB; any failure in either step lands here.
             MsgBox("doz : " & ex.ToString)
             Throw ex
         End Try
@@ -358,9 +358,9 @@ Partial Public Class DB등록
 
         'DB가 존재하는지 확인
         Try
-            ' A nonzero dpu result refuses an existing database. The exception is thrown inside
+            ' A nonzero CountTypistNotViewed result refuses an existing database. The exception is thrown inside
             ' its own Try, so it is shown a second time and then rethrown.
-            If dpu(mServer, mDB) <> 0 Then
+            If CountTypistNotViewed(mServer, mDB) <> 0 Then
                 MsgBox("dpa메소드 Look!")
                 Throw New System.ApplicationException("이미 있는 데이터베이스입니다.")
             End If
@@ -371,8 +371,8 @@ Partial Public Class DB등록
 
         '파일 존재하는지 확인 (test 메소드 호출)
         Try
-            ' A nonzero dpt result stops dpa before any database is created.
-            If dpt(mServer, bakPath) <> 0 Then
+            ' A nonzero CountTypistViewed result stops dpa before any database is created.
+            If CountTypistViewed(mServer, bakPath) <> 0 Then
                 MsgBox("dpa메소드 Look!")
                 Throw New System.ApplicationException("BAK파일이 존재하지않습니다")
             End If
@@ -381,12 +381,12 @@ Partial Public Class DB등록
             Throw ex
         End Try
 
-        ' A blank mDir takes the dpd path; otherwise mDir is the backup file name and mLDir is
+        ' A blank mDir takes the GetCreateDatabaseSql path; otherwise mDir is the backup file name and mLDir is
         ' passed to doz as strLFN, where blank means look it up.
         If mDir.Trim = "" Then
             'mDir가 비어있을 경우 그냥 붙임
             Try
-                dpn(dpd(mDB), dpb(mServer, "", "dbAdmin", "<db-password>"))
+                ExecuteSql(GetCreateDatabaseSql(mDB), GetConnectionString(mServer, "", "dbAdmin", "<db-password>"))
             Catch ex As Exception
                 MsgBox("dpd : " & ex.ToString)
                 Throw ex
@@ -406,22 +406,22 @@ Partial Public Class DB등록
         End If
 
         Try
-            ' dpc, dpg and dph run in this order, and the first failure stops the ones after it.
-            dpn(dpc(bakPath, ldfPath), dpb(mServer, "", "dbAdmin", "<db-password>"))
+            ' GetTrustedConnectionString, GetRestoreSql and GetRestoreFromFileSql run in this order, and the first failure stops the ones after it.
+            ExecuteSql(GetTrustedConnectionString(bakPath, ldfPath), GetConnectionString(mServer, "", "dbAdmin", "<db-password>"))
         Catch ex As Exception
             MsgBox("dpc : " & ex.ToString)
             Throw ex
         End Try
 
         Try
-            dpn(dpg(mDB, bakPath), dpb(mServer, "", "dbAdmin", "<db-password>"))
+            ExecuteSql(GetRestoreSql(mDB, bakPath), GetConnectionString(mServer, "", "dbAdmin", "<db-password>"))
         Catch ex As Exception
             MsgBox("dpg : " & ex.ToString)
             Throw ex
         End Try
 
         Try
-            dpn(dph(mDB, bakPath), dpb(mServer, "", "dbAdmin", "<db-password>"))
+            ExecuteSql(GetRestoreFromFileSql(mDB, bakPath), GetConnectionString(mServer, "", "dbAdmin", "<db-password>"))
         Catch ex As Exception
             MsgBox("dph : " & ex.ToString)
             Throw ex

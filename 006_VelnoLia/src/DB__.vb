@@ -105,96 +105,38 @@ Partial Public Class DB등록
     ''' Integer fields start at 0 and String fields at Nothing, so every member below has that
     ''' default until code assigns it.
     ''' </summary>
-    Private m_nOutLenStation As Integer
+    Private dll As Integer
 
-    Private m_nLenStation As Integer
-    Private m_nTotPurLenStation As Integer
-    Private m_strVanCode As String
+    Private m회사구분 As Integer
+    Private dlo As String
     ''' <summary>
     ''' This value only holds something after an assignment. Before that it is 0, the default for an
     ''' Integer.
     ''' </summary>
-    Private m_nWebID As Integer  ' 거래처코드변경시 WEB 코드 ID
-    Private m_strDBServer As String     ' 선택된 DB서버
-    Private m_strDBName As String       ' 선택된 DB이름
-    Private m_strSpCate_ISP As String
-    Private m_strCust_ISP As String
-    Private m_strDBID_ISP As String
+    Private dlp As Integer  ' 거래처코드변경시 WEB 코드 ID
+    Private dlq As String     ' 선택된 DB서버
+    Private dlr As String       ' 선택된 DB이름
+    Private dls As String
+    Private dlt As String
+    Private dlu As String
     ''' <summary>
     ''' DataTable fields are Nothing until assigned, so reading Rows or Columns before that throws
     ''' NullReferenceException.
     ''' </summary>
-    Private m_dt거래처 As DataTable
-    Private m_dt거래처월차 As DataTable
-    Private m_dtmainServer As DataTable
-    ''' <summary>
-    ''' A Boolean field starts as False.
-    ''' </summary>
-    Private m_b초기화 As Boolean
-    ''' <summary>
-    ''' ArrayList stores items as Object. Every read needs a cast to the type that was added, and a
-    ''' wrong cast fails only at run time. Each list is Nothing until it is created with New.
-    ''' </summary>
-    Private m_alSpCateList As ArrayList '특수업종리스트를 위한 임시 아이디 와 특수업종을
-    ''' <summary>
-    ''' The Updated and UpdateCmd lists come in pairs (구버전, main, Sub), so code that fills one list
-    ''' of a pair is likely to be read together with its partner; keep both lists of a pair in step
-    ''' when adding or removing entries.
-    ''' </summary>
-    Private m_al구버전Updated As ArrayList
-    Private m_al구버전UpdateCmd As ArrayList
-    Private m_alUpdated As ArrayList
-    Private m_alUpdateCmd As ArrayList
-    Private m_alUpdatedSub As ArrayList
-    Private m_alUpdateCmdSub As ArrayList
-    Private m_alResult As ArrayList
-    Private m_strAddress As String
-    Private m_strConnectString As String
-    Private m_strWebSite As String
-    ''' <summary>
-    ''' A String array declared without bounds is Nothing, not empty, so calling Length or looping
-    ''' over it before assignment throws.
-    ''' </summary>
-    Private m_str해지바이스() As String
-    Private m_al해지바이스 As ArrayList
-    Private m_alDBList As ArrayList
-    ''' <summary>
-    ''' A Thread object can be started only once, so each run needs a new Thread. Code running on it
-    ''' must not touch controls directly.
-    ''' </summary>
-    Private m_thd적용 As Thread
-    ''' <summary>
-    ''' These progress fields start at 0 and False. If they are shared between the worker thread and
-    ''' the UI thread, each write must be visible to the other side.
-    ''' </summary>
-    Private m_이전프로그레스값 As Integer
-    Private m_b프로그레스완료여부 As Boolean
-    Private m_str전자게시판주소 As String
-    Private m_str거래처이름 As String
-    Private m_str사업번호 As String
+    Private dlv As DataTable
+    Private dmh As String
     ''' <summary>
     ''' FileInfo caches Length, Exists and timestamps at first access. Call Refresh to see later
     ''' changes to the file.
     ''' </summary>
-    Private m_fiData파일 As FileInfo
+    Private dmt As FileInfo
 
-    Private m_strCompressFiles As String
-    ''' <summary>
-    ''' The zip password is held as a plain String for the whole lifetime of the form.
-    ''' </summary>
-    Private m_strZipPwd As String
-    Private m_strCompressFolder1st As String
+    Private dmu As String
 
-    ''' <summary>
-    ''' Dim at class level declares a Private field. The connection lives across method calls, so it
-    ''' must be opened before each use and closed or disposed when finished, or it stays held until
-    ''' the form is collected.
-    ''' </summary>
-    Dim m_oleHosting As System.Data.OleDb.OleDbConnection
     ''' <summary>
     ''' Also Private by default, and Nothing until a result table is assigned.
     ''' </summary>
-    Dim ds_rst As DataTable
+    Dim dmy As DataTable
 
 
 #End Region

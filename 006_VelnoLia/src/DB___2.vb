@@ -317,7 +317,7 @@ Partial Public Class DB등록
 
 #Region "각 Form 에서 시스템적인 작업을 추가함"
     ''' <summary>
-    ''' First writes the database name and ID together with the selected server through dpn, then
+    ''' First writes the database name and ID together with the selected server through ExecuteSql, then
     ''' stores dtp호스팅종료일 as 종료일 in the first matching 호스팅관리 row; a failed write, including no server
     ''' selected, stops before the update.
     ''' </summary>
@@ -329,8 +329,8 @@ Partial Public Class DB등록
         Dim tDS As DataTable
 
         Try
-            dpn(dpi(tb호스팅DB이름.Text), CStr(dpb(cb호스팅DB서버.SelectedItem.ToString(), "", "", "")))
-            dpn(dpj(tb호스팅ID.Text), CStr(dpb(cb호스팅DB서버.SelectedItem.ToString(), "", "", "")))
+            ExecuteSql(GetResetUserModeSql(tb호스팅DB이름.Text), CStr(GetConnectionString(cb호스팅DB서버.SelectedItem.ToString(), "", "", "")))
+            ExecuteSql(GetDetachAttachSql(tb호스팅ID.Text), CStr(GetConnectionString(cb호스팅DB서버.SelectedItem.ToString(), "", "", "")))
         Catch ex As Exception
             MsgBox("시스템 INI파일에 기록중 오류가 발생하였습니다" + vbCrLf + ex.ToString)
             Exit Sub

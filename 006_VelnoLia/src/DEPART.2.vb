@@ -53,7 +53,7 @@ Partial Public Class DEPART
     ''' Builds one character per checkbox ("0" means checked) plus a two-digit sort index; the
     ''' positions must match the ones Load reads.
     ''' </summary>
-    Private Sub DEPART_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DEPART_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If B라이센스조회("I") = False Then Exit Sub
 
         Dim FX As String = ""
@@ -83,7 +83,7 @@ Partial Public Class DEPART
         End If
     End Sub
 
-    Private Sub DEPART_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DEPART_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If B라이센스조회("L") = False Then Exit Sub
 
         Me.KeyPreview = True

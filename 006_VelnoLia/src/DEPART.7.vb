@@ -6,7 +6,7 @@ Partial Public Class DEPART : Inherits System.Windows.Forms.Form
     Private dzo As Boolean
     Private dzz As String
 
-    Private Sub 미리보기출력()
+    Private Sub ebn()
         If rd수량.Checked Then dzz = config.xxPICEA Else dzz = config.xxPICGUM
 
         eab.Text = Me.Text : eab.Title = eab.Text

@@ -7,6 +7,11 @@
 ''' </summary>
 Public Class DateCount
 
+    ''' <summary>
+    ''' The build mark both parts test; nothing in the program sets it, so the list is always built.
+    ''' </summary>
+    Private he As String = ""
+
     Private Sub DateCount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If he = "4" Then Exit Sub

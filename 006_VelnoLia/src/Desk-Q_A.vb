@@ -12,7 +12,7 @@ Partial Public Class Desk서비스메신저
     ''' and hqv, so each pass reloads them from the current row before that call. Two passes over
     ''' the unfiltered result then fill the title bar, lb당일, lb평균처리시간 and config.x상담창_대기.
     ''' </summary>
-    Private Sub hrz(Optional ByVal a As Integer = -1)
+    Private Sub F전체읽기(Optional ByVal a As Integer = -1)
         Me.Cursor = Cursors.WaitCursor
         ' hpg keeps the mode exactly as passed, before a 0 is replaced by the combo box index
         ' below.

@@ -27,12 +27,12 @@ Partial Public Class DeskASstat
     ''' <summary>
     ''' Column helper for Fp직원별, created in Load.
     ''' </summary>
-    Private eni As fp유틸
+    Private 컬럼 As fp유틸
 
     ''' <summary>
     ''' Puts the window back into the normal state once it has closed.
     ''' </summary>
-    Private Sub DeskASstat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub DeskASstat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.WindowState = FormWindowState.Normal
     End Sub
 
@@ -42,7 +42,7 @@ Partial Public Class DeskASstat
     ''' third width sits at positions 25 to 27. Values must fit these widths for the reading side to
     ''' line up.
     ''' </summary>
-    Private Sub DeskASstat_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DeskASstat_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' When this check holds, nothing is saved.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(2096) Then Exit Sub
         Dim kk As Integer : Dim n As String = ""
@@ -61,17 +61,17 @@ Partial Public Class DeskASstat
     ''' <summary>
     ''' Re-enables the label that Enter may have disabled.
     ''' </summary>
-    Private Sub DeskASstat_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DeskASstat_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         Me.lb평균처리시간라벨.Enabled = True
     End Sub
 
-    Private Sub DeskASstat_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DeskASstat_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
         ' The label is disabled only when config.xJIGWON matches this value, and Leave turns it
         ' back on.
         If config.xJIGWON = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584740) Then Me.lb평균처리시간라벨.Enabled = False
     End Sub
 
-    Private Sub DeskASstat_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DeskASstat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Unlike the checks in closing and F창설정읽기, this one is negated: Load does nothing at all
         ' unless it holds.
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(2100) Then Exit Sub
@@ -142,8 +142,8 @@ Partial Public Class DeskASstat
         ' The sheet always has exactly 20 rows.
         aa.RowCount = 20
 
-        eni = New fp유틸(Fp직원별)
-        eni.spFIELD = {
+        컬럼 = New fp유틸(Fp직원별)
+        컬럼.spFIELD = {
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585380), "", ""}, _
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585388), config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585396)}, _
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585406), config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585414)}, _
@@ -153,7 +153,7 @@ Partial Public Class DeskASstat
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585492), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585498), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585512)}, _
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585522), "", ""}
         }
-        eni.spEXTEND = {
+        컬럼.spEXTEND = {
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585534), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585546)}, _
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585552), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585562)}, _
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585568), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585582)}, _
@@ -163,12 +163,12 @@ Partial Public Class DeskASstat
         {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585636), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585646)}
         }
 
-        eni.fp정의(False, True)
+        컬럼.fp정의(False, True)
         ' The header text of a single column is drawn in red.
-        Fp직원별S.ColumnHeader.Cells(0, eni.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585652), True, True)).ForeColor = Color.Red
-        Call eoh()
-        Call eoa()
-        Call enz(False)
+        Fp직원별S.ColumnHeader.Cells(0, 컬럼.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585652), True, True)).ForeColor = Color.Red
+        Call F창설정읽기()
+        Call set_spread()
+        Call 통계조회(False)
         ' The refresh timer is stopped only after the three calls above have run.
         Me.tm갱신요청.Stop()
         enf = True

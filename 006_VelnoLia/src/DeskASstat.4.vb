@@ -145,8 +145,8 @@ Partial Public Class DeskASstat
         Fp직원별S.SelectionPolicy = FarPoint.Win.Spread.Model.SelectionPolicy.Single
         Fp직원별S.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
 
-        Fp직원별S.Columns(eni.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589312), True, True), eni.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589320), True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        Fp직원별S.Columns(eni.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589330), True, True), eni.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589338), True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Fp직원별S.Columns(컬럼.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589312), True, True), 컬럼.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589320), True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Fp직원별S.Columns(컬럼.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589330), True, True), 컬럼.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589338), True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
     End Sub
 

@@ -14,7 +14,7 @@ Partial Public Class DeskAspPermit
     ''' selection and calls 세부조회 for the selected row. OldS_sn is an ehk value whose row should be
     ''' reselected; nOld keeps the previous active row as a fallback.
     ''' </summary>
-    Private Sub 명단조회(Optional ByVal OldS_sn As Integer = 0)
+    Private Sub QryAfterSave(Optional ByVal OldS_sn As Integer = 0)
 
         Cursor = Cursors.WaitCursor '마우스가 모레시계로
         Dim sWHERE As String

@@ -308,7 +308,7 @@ Partial Public Class DeskAspPermit
     ''' <summary>
     ''' Escape marks the key handled and closes the form.
     ''' </summary>
-    Private Sub DeskAspPermit_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DeskAspPermit_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True

@@ -9,7 +9,7 @@ Partial Public Class DeskAspPermit
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' eho and ehp are overwritten for every detail row, so once 가망리스트조회 finishes they hold the
+    ''' eho and ehp are overwritten for every detail row, so once 세부조회 finishes they hold the
     ''' Etime and ehp values of the last row loaded, or their earlier values if the query returned
     ''' no rows.
     ''' </summary>
@@ -31,7 +31,7 @@ Partial Public Class DeskAspPermit
     ''' Reads the key fields of row p in FpS, brings the product and user-count inputs in line with
     ''' them, then queries 가망회원 and rebuilds FpS세부 with one row per record returned.
     ''' </summary>
-    Private Sub 가망리스트조회(ByVal p As Integer)
+    Private Sub 세부조회(ByVal p As Integer)
         Dim row As Integer = FpS.Cells(p, ehz.pos("rowno", True, True)).Text
 
         Dim 제품명 As String = FpS.Cells(p, ehz.pos("제품명", True, True)).Text

@@ -1,4 +1,4 @@
-Imports Farpoint.Win.Spread
+﻿Imports Farpoint.Win.Spread
 
 Partial Public Class DeskAspPermit
     Inherits System.Windows.Forms.Form
@@ -9,7 +9,7 @@ Partial Public Class DeskAspPermit
     ''' product, user limit and encrypted fields on the host, logs the action and calls 자료이동설치확인.
     ''' Rows with text in the 창고 column are refused here.
     ''' </summary>
-    Private Sub 승인처리(ByVal refresh As Boolean)
+    Private Sub fs신청(ByVal refresh As Boolean)
         Dim dbid As Integer
         Dim custName, custCode, serialNo, prodDate, lastRenew, product As String
         Dim newDate As String
@@ -274,7 +274,7 @@ Partial Public Class DeskAspPermit
 
             With tb.Rows(0)
 
-                ' Unlike 승인처리, the date here always comes from dt1; there is no nine-day refresh
+                ' Unlike fs신청, the date here always comes from dt1; there is no nine-day refresh
                 ' mode.
                 .Item("date") = util.DTOC4(dt1.Value, False)
 
@@ -302,7 +302,7 @@ Partial Public Class DeskAspPermit
             End With
         End If
 
-        ' As in 승인처리, logging and the install check run whether or not the host row was found.
+        ' As in fs신청, logging and the install check run whether or not the host row was found.
         Dim dbc0 As New OleDb.OleDbConnection(config.ConnStr)
         dbc0.Open()
 

@@ -48,7 +48,7 @@ Partial Public Class DeskAspPermit
     Private eif() As String
     Private eig() As String
 
-    Private Sub DeskAspPermit_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DeskAspPermit_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Restoring the normal state first makes Height, Width, Top and Left report the normal
         ' window bounds, not the maximized or minimized ones.
         Me.WindowState = FormWindowState.Normal
@@ -88,7 +88,7 @@ Partial Public Class DeskAspPermit
     ''' field table, then restores the saved layout and reads data. The field table must be set and
     ''' fp정의 called before any ehz.pos lookup below.
     ''' </summary>
-    Private Sub DeskAspPermit_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DeskAspPermit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
 
         Fp세부.ContextMenu = ContextMenu2
@@ -151,6 +151,7 @@ Partial Public Class DeskAspPermit
 
         'B===========================
         ehz = New fp유틸(Fp)
+        fp_1 = ehz
         With ehz
             Dim aData(,) As String
             ' Field table of 31 rows (0 to 30) by three columns. Column 0 takes a string table
@@ -259,6 +260,7 @@ Partial Public Class DeskAspPermit
         ehz.fp정의(False, True)
 
         eia = New fp유틸(Fp세부)
+        fp세부_1 = eia
         With eia
             ' Takes ehz's field table, giving Fp세부 the same columns as Fp.
             .spFIELD = ehz.spFIELD

@@ -657,7 +657,7 @@ Public Class DeskDbHosting
     ''' Escape marks the key handled and closes the form without saving layout; Return leaves the
     ''' method without touching the event.
     ''' </summary>
-    Private Sub fp_KeyDown(ByVal 보낸이 As Object, ByVal 받은이 As System.Windows.Forms.KeyEventArgs)
+    Private Sub fp_KeyDown(ByVal 보낸이 As Object, ByVal 받은이 As System.Windows.Forms.KeyEventArgs) Handles fp.KeyDown
         Select Case 받은이.KeyCode
             Case Keys.Return
                 Return

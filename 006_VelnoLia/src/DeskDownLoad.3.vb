@@ -428,7 +428,7 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' Returns without saving when SkaywalerMj032 starts with "Q".
     ''' </summary>
-    Private Sub DeskDownLoad_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DeskDownLoad_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         '그리드 칼럼 폭 정보 저장 
         If Strings.Left(SkaywalerMj032, 1) = "Q" Then Exit Sub
         Me.WindowState = FormWindowState.Normal ''최대화되어 잇는 경우 컨피그 파일에 최대화 수치를 적으면 망가짐 

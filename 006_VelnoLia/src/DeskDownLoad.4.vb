@@ -25,7 +25,7 @@ Partial Public Class DeskDownLoad
     ''' starts the first load and fills the two choice boxes. The steps are in this order because
     ''' fou sizes columns by index and fov(0) expects the grids to be built already.
     ''' </summary>
-    Private Sub fot(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub fot(ByVal a As System.Object, ByVal b As System.EventArgs) Handles MyBase.Load
         ' Leaves the whole setup undone when this check returns True.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(2568) = True Then Exit Sub
 
@@ -33,7 +33,7 @@ Partial Public Class DeskDownLoad
 
         ' Both wrappers must exist before any foo.pos call below, since pos looks up column
         ' indexes in the field list defined here.
-        foo = New fp유틸(Fp) : fop = New fp유틸(Fp세부)
+        foo = New fp유틸(Fp) : fop = New fp유틸(Fp세부) : mCol = foo
         With foo
             .spFIELD = New String(,) {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652488), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652496), "", ""}, _
                             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652504), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652518), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652526), "", ""}, _
@@ -180,7 +180,7 @@ Partial Public Class DeskDownLoad
     ''' </summary>
     Private Sub fov(Optional ByVal a As Integer = 0)
         Fp.Visible = False : pb시디.Visible = True
-        fow(a)
+        LoadList(a)
     End Sub
 
 End Class

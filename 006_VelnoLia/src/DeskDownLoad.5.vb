@@ -293,7 +293,7 @@ Partial Public Class DeskDownLoad
 
         mView.Sort = "m_TELNO"
         If p검색조건 = 2 Or p검색조건 = 4 Or p검색조건 = 7 Then
-            새로고침_버튼(New Object, New System.EventArgs)
+            bt새로고침_Click(New Object, New System.EventArgs)
         End If
         If FpS.RowCount > 0 Then
             If li_rowp > -1 Then

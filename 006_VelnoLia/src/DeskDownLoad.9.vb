@@ -487,13 +487,13 @@ Partial Public Class DeskDownLoad
     End Sub
 
     ''' <summary>
-    ''' Sends the SELECT text through UtilWebService.NoneQryHome, then calls fow(0).
+    ''' Sends the SELECT text through UtilWebService.NoneQryHome, then calls LoadList(0).
     ''' </summary>
     Private Sub fqh(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm제품등록첫제품복구.Click
         Dim Reval As Boolean
         Dim strSQL As String : strSQL = "SELECT * FROM InterLocks WHERE PageCode='MMC' and Title = '사진선정' order by LockNo desc"
         Reval = UtilWebService.NoneQryHome(strSQL, "")
-        fow(0)
+        LoadList(0)
     End Sub
 
     ''' <summary>

@@ -81,21 +81,21 @@ Partial Public Class DeskDownLoad
 
     Public p검색조건 As Integer
     Public pSQL검색 As String
-    Dim MyCommand As System.Data.OleDb.OleDbCommand
+    Dim mCmd As System.Data.OleDb.OleDbCommand
     Dim MyDataReader As System.Data.OleDb.OleDbDataReader
     ''' <summary>
     ''' An OleDbCommandBuilder generates insert, update and delete commands only for the adapter it
     ''' is built on, and only when that adapter's select returns a key or unique column.
     ''' </summary>
-    Dim MyDataAdapter As System.Data.OleDb.OleDbDataAdapter
-    Dim MyCommandBuilder As System.Data.OleDb.OleDbCommandBuilder
-    Dim MyDataTable As DataTable
+    Dim mAdapter As System.Data.OleDb.OleDbDataAdapter
+    Dim mBuilder As System.Data.OleDb.OleDbCommandBuilder
+    Dim mTable As DataTable
     ''' <summary>
     ''' A DataView filters and sorts its table's rows without copying them, so edits made through a
     ''' view land in the underlying DataTable.
     ''' </summary>
-    Dim MyDataView As DataView
-    Dim MyDataView2 As DataView
+    Dim mView As DataView
+    Dim mView2 As DataView
     Dim MyOleDbConnection As System.Data.OleDb.OleDbConnection
     Dim MyCommandBuilder1 As System.Data.OleDb.OleDbCommandBuilder
     Dim MyCommandBuilder2 As System.Data.OleDb.OleDbCommandBuilder
@@ -172,6 +172,6 @@ Partial Public Class DeskDownLoad
     ''' Both fields are Nothing until an fp유틸 instance is assigned, and calls through them before
     ''' that throw NullReferenceException.
     ''' </summary>
-    Dim c_vi As fp유틸
+    Dim mCol As fp유틸
     Dim c_ju As fp유틸
 End Class

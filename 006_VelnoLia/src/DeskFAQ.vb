@@ -585,7 +585,7 @@ L1:
             bt검색_Click(sender, e)
         End If
     End Sub
-    Private Sub DeskFAQ_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DeskFAQ_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Space   '스페이스바 - 검색
                 If b검색포커스 = False Then

@@ -423,7 +423,7 @@ LLL:
         '----------------------
     End Sub
 
-    Private Sub DeskLanPermit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DeskLanPermit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
         Select Case e.KeyCode
             Case Keys.Escape

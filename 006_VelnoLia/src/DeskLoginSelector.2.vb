@@ -13,7 +13,7 @@ Imports Microsoft.Win32
 Partial Public Class DeskLoginSelector
     Inherits System.Windows.Forms.Form
 
-    Private Sub DeskLoginSelector_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeskLoginSelector_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             ' flag is passed by value, so LoadDate cannot clear it, and InitForm runs whenever

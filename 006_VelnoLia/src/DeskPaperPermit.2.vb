@@ -42,7 +42,7 @@ Partial Public Class DeskPaperPermit
     ''' <summary>
     ''' Saves the window and column layout in the fixed-width form that 화면배치불러오기 slices apart.
     ''' </summary>
-    Private Sub DeskPaperPermit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DeskPaperPermit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Restoring Normal first means a maximized or minimized window records its normal size and
         ' position.
         Me.WindowState = FormWindowState.Normal
@@ -63,12 +63,12 @@ Partial Public Class DeskPaperPermit
     End Sub
 
     Private ggp As String
-    Private Sub DeskPaperPermit_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DeskPaperPermit_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         If p거래처코드 <= 0 Then
             bt주문.Enabled = False : ck전체보기.Checked = True
         Else
-            gik()
+            Slipinput()
             dt1.Enabled = False : dt2.Enabled = False
         End If
         cb발송완료.DataSource = ggz
@@ -130,6 +130,7 @@ Partial Public Class DeskPaperPermit
 
         With Fp
             ghx = New fp유틸(Fp)
+            fpUtil = ghx : f = ghx
             ' One row per grid column in display order; ghx.pos later finds a column by these
             ' names.
             ghx.spFIELD = New String(,) { _

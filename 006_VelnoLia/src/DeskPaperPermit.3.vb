@@ -170,7 +170,7 @@ Partial Public Class DeskPaperPermit
         If FpS.RowCount > 0 Then
             FpS.SetActiveCell(0, 0)
             FpS.AddSelection(0, 0, 1, 1)
-            gjb(0)
+            F화면관리(0)
         End If
 
         If (cb승인처조건.SelectedIndex > 1) AndAlso (config.xJIGWON <> "0000") AndAlso (config.xJIGWON명 = "본사" Or config.xJIGWON명 = "CIS") Then

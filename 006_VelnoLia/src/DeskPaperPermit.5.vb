@@ -306,11 +306,11 @@ Partial Public Class DeskPaperPermit
     End Sub
 
     ''' <summary>
-    ''' A click loads the row through LoadRowData, keeps its 고유번호 in p_departFlag and copies its 거래처
+    ''' A click loads the row through F화면관리, keeps its 고유번호 in p_departFlag and copies its 거래처
     ''' into the text box.
     ''' </summary>
     Private Sub Fp_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp.CellClick
-        LoadRowData(e.Row)
+        F화면관리(e.Row)
 
         p_departFlag = FpS.Cells(e.Row, fpUtil.pos("고유번호", True, True)).Text
         tb거래처.Text = FpS.Cells(e.Row, fpUtil.pos("거래처", True, True)).Text

@@ -122,7 +122,7 @@ Partial Public Class DeskPaperPermit
 
          Try
             ftp.DownloadFile("cdunzip32.zip")
-            AddHandler CdUnZipNET1.UnZipMessageCallback, AddressOf Me.F윈용파일_압축해제_콜백메시지
+            AddHandler CdUnZipNET1.UnZipMessageCallback, AddressOf Me.CDBUnZip_OnFileProgress
             With CdUnZipNET1
                .OverwriteFlag = True
                .MinorStatusFlag = True
@@ -150,7 +150,7 @@ Partial Public Class DeskPaperPermit
    End Function
 
 
-   Private Sub Fp_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+   Private Sub Fp_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Fp.KeyDown
       Dim kk As Keys = CType(e.KeyCode, System.Windows.Forms.Keys)
       Select Case kk
          Case Keys.Escape

@@ -388,7 +388,7 @@ Partial Public Class DeskTeltaDex
 
         Else
 
-        etf(True)
+        ENB단위기능(True)
 
         erx = enOkNhWuVuCNOPbMVj.eaFkVdCf4(606138)
         '
@@ -460,7 +460,7 @@ Partial Public Class DeskTeltaDex
     ''' error, a non-object root, a non-string value or a missing member all end at the red message
     ''' below.
     ''' </summary>
-    Private Function etu(ByVal a As String) As Boolean
+    Private Function F기능처리(ByVal a As String) As Boolean
         Try
 
             Dim json As New JsonTextParser()

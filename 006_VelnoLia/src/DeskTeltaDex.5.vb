@@ -7,7 +7,7 @@ Partial Public Class DeskTeltaDex
     ''' array, writes the kept rows to the sheet, then updates the status labels and starts the
     ''' timer. It returns False only when no "list" member exists.
     ''' </summary>
-    Private Function etv(ByVal a As String) As Boolean
+    Private Function F조회처리(ByVal a As String) As Boolean
 
         Dim prs As New JsonTextParser()
         Dim obj As JsonObject

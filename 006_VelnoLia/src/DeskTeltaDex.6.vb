@@ -248,7 +248,7 @@ Partial Public Class DeskTeltaDex
 
         ' The browser opens with the typed text as its search term. Row 0 of retArr supplies the
         ' code, name and third value.
-        Dim xx As New XBROW(Dock_Fill_여부.일반, False, tb거래처.Text, "")
+        Dim xx As New XBROW("거래처", False, tb거래처.Text, "")
         xx.is매출계산서발행유무체크 = True
 
         If xx.ShowDialog = Windows.Forms.DialogResult.OK Then

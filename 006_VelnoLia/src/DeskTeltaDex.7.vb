@@ -296,7 +296,7 @@ Partial Public Class DeskTeltaDex
 
     Private Shadows Sub evh(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처붙여넣기.Click
         tb거래처.Text = Clipboard.GetText
-        eup(sender, e)
+        bt거래처_Click(sender, e)
     End Sub
 
     Private Shadows Sub evi(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품목붙여넣기.Click

@@ -135,7 +135,7 @@ Partial Public Class DeskTeltaDex
         Next
 
         etx(conn)
-        ety(dt)
+        오늘가수금표시(dt)
 
         conn.Close()
 

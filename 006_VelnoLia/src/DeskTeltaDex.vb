@@ -67,16 +67,31 @@ Partial Public Class DeskTeltaDex
     Public pID, p입금일자, p입금자, p입금액, p전표일자 As String
     Public p전표번호 As Integer
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the screen on one client (the code the screen's queries read from lb거래처코드).
+    ''' n화면 is taken as the caller gives it; nothing here reads it.
+    ''' </summary>
+    Public Sub New(ByVal p거래처코드 As Integer, ByVal n화면 As Integer)
+        Me.New()
+        s거래처코드 = CStr(p거래처코드)
+        lb거래처코드.Text = s거래처코드
+    End Sub
+
     ''' <summary>
     ''' Boolean fields here start False, so every flag in this class reads False until code sets it.
     ''' </summary>
-    Private b전표입력여부 As Boolean
-    Private s출력시작 As String
+    Private erh As Boolean
+    Private eri As String
     Private s출력종료 As String
     Private s메신저입금자 As String
     Private s메신저입금액 As String
     Private s메신저입금일시 As String
-    Private b뱅크에이 As Boolean
+    Private ern As Boolean
     ''' <summary>
     ''' Both lists are only declared, so they hold Nothing until a List is created; calling Add or
     ''' Count before that throws NullReferenceException.
@@ -103,13 +118,13 @@ Partial Public Class DeskTeltaDex
     Private d시작시간 As Date
     Private d종료시간 As Date
     Private ts시간 As TimeSpan
-    Private sh시작 As String
-    Private sh종료 As String
-    Private sm시작 As String
-    Private sm종료 As String
+    Private esc As String
+    Private esd As String
+    Private ese As String
+    Private esf As String
     Private su1 As fp유틸
-    Private su2 As fp유틸
-    Private su3 As fp유틸
+    Private esh As fp유틸
+    Private esi As fp유틸
 
     Private b메신저확인여부 As Boolean
     Private b전표입력중복확인 As Boolean

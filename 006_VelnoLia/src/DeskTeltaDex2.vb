@@ -23,11 +23,11 @@ Partial Public Class DeskTeltaDex
     Dim esq() As String
     ''' <summary>
     ''' est, esu and esv hold one row's values while it is written and are overwritten on the next
-    ''' row; esx is spliced into the select list of 오늘수금토목.
+    ''' row; esx is spliced into the select list of etz.
     ''' </summary>
     Dim est, esu, esv, esx As String
 
-    Private Sub 오늘가수금보기(ByVal dbConn As OleDbConnection)
+    Private Sub etx(ByVal dbConn As OleDbConnection)
         Dim dt As OleDbDataAdapter
         Dim DS As DataTable
         Dim sSQLSTR As String = ""
@@ -111,7 +111,7 @@ Partial Public Class DeskTeltaDex
     ''' Runs its own query with no date window and writes every returned row; the per-row cell
     ''' mapping matches 오늘가수금표시 column for column.
     ''' </summary>
-    Private Sub 오늘수금토목(ByVal dbConn As OleDbConnection)
+    Private Sub etz(ByVal dbConn As OleDbConnection)
         Dim DTSTR As String
         Dim dt As OleDbDataAdapter
         Dim DS As DataTable
@@ -179,7 +179,7 @@ Partial Public Class DeskTeltaDex
     ''' the same date prefix but different codes, the list gets a header line, a line "2", XYCGA,
     ''' "5" plus both codes, then a blank line.
     ''' </summary>
-    Private Sub 위험수금사항Display()
+    Private Sub eua()
         Dim i, c, j, k As Integer
         Dim BA, [AS], RW, GRBA, GRAS As String
         Dim DTSTR As String = ""
@@ -261,13 +261,13 @@ Partial Public Class DeskTeltaDex
     End Sub
 
     Private Sub fp_LeaveCell(ByVal a As Object, ByVal b As LeaveCellEventArgs) Handles fp.LeaveCell
-        ' The same euh(True) call runs when the grid leaves a cell and when the control loses
+        ' The same 변경내역저장(True) call runs when the grid leaves a cell and when the control loses
         ' focus, so it happens whether focus moves inside the grid or out of it.
-        euh(True)
+        변경내역저장(True)
     End Sub
 
     Private Sub fp_Leave(ByVal a As Object, ByVal b As EventArgs) Handles fp.Leave
-        euh(True)
+        변경내역저장(True)
     End Sub
 
 End Class

@@ -100,7 +100,7 @@ Partial Public Class DeskTop
 				F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "before reading 입찰테이블, 거래처별입찰내역", "DeskTop.vb, 정보표시", False)
 
 				' Each entry of the returned list becomes its own line.
-				genres = gyf(cn입찰, NullToStr(.Item("상호")))
+				genres = F서비스내역(cn입찰, NullToStr(.Item("상호")))
 
 				If genres.Count > 0 Then
 					For i = 0 To genres.Count - 1

@@ -72,7 +72,7 @@ Partial Public Class DeskTop
     ''' Does nothing without the "V" permission, or when the same tag is already first, so repeated
     ''' searches for one customer don't fill the list.
     ''' </summary>
-    Private Sub F최근검색처_입력(ByVal p거래처코드 As Integer, ByVal p거래처상호 As String)
+    Private Sub gzx(ByVal p거래처코드 As Integer, ByVal p거래처상호 As String)
 
         If 권한확인("V") = False Then Exit Sub
 

@@ -7,7 +7,7 @@ Partial Public Class DeskTop
     ''' </summary>
     Dim guw As String, guy As String
 
-    Private Sub DeskTop_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DeskTop_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If xID = "galvevel" Then Me.Close()
         If xJIGWON = "관리자" Then
             F독립폼관리(New Desk서비스메신저, "", False, False)
@@ -27,14 +27,14 @@ Partial Public Class DeskTop
         End If
     End Sub
 
-    Private Sub DeskTop_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub DeskTop_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         NotifyIcon1.Visible = False
         ' Hiding the tray icon before disposing it takes it out of the notification area right
         ' away.
         NotifyIcon1.Dispose()
     End Sub
 
-    Private Sub DeskTop_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DeskTop_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restoring to Normal first means the saved size and position are the normal bounds, not
         ' those of a minimized or maximized window.
         Me.WindowState = FormWindowState.Normal

@@ -5,7 +5,7 @@ Imports FarPoint.Win.Spread.CellType
 Partial Public Class DeskTop
     Inherits System.Windows.Forms.Form
 
-    Private Sub gvv(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub createFp거래처S(ByVal sender As Object, ByVal e As System.EventArgs)
         ' KeyPreview lets the form see key presses before the focused control does, so form-level
         ' key handling also works while a grid or text box has focus.
         KeyPreview = True

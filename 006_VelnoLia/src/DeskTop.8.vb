@@ -24,7 +24,7 @@ Partial Public Class DeskTop
     ''' Argument a is a customer code to select, b is a business number or search text, and c is a
     ''' name; all three are optional.
     ''' </summary>
-    Private Sub F거래처조회(Optional ByVal a As Integer = 0, Optional ByVal b As String = "", Optional ByVal c As String = "")
+    Private Sub sub거래처조회(Optional ByVal a As Integer = 0, Optional ByVal b As String = "", Optional ByVal c As String = "")
         '------------------------------------------------------------------------
         '거래처전용 색인번호
         '1.거래처관리

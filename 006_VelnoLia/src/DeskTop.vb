@@ -1,6 +1,9 @@
 Option Strict Off
 Option Explicit On
 Partial Public Class DeskTop : Inherits System.Windows.Forms.Form
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 #Region " Windows Form Designer generated code "
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
@@ -234,7 +237,7 @@ Partial Public Class DeskTop : Inherits System.Windows.Forms.Form
     ''' The six fp유틸 references start as Nothing; each must be given an instance before any of its
     ''' members is called.
     ''' </summary>
-    Dim fpHelper1, fpHelper2, fpHelper3, fpHelper4, fpHelper5, fpHelper6 As fp유틸
+    Dim gva, gvd, m용지열, m메신저열, fpHelper5, fpHelper6 As fp유틸
     ''' <summary>
     ''' Held as a String, so comparing two values as they stand orders them as text, for example
     ''' "10" sorts before "9"; convert them before any numeric comparison.

@@ -38,7 +38,7 @@ Public Class DeskWinFaq
     ''' </summary>
     Dim dtDoctorWinHelp As DataTable
 
-    Private Sub DeskWinFaq_Load(sender As Object, e As EventArgs)
+    Private Sub DeskWinFaq_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         ' The layout string holds fixed-width fields: chars 1-4 are height, 5-8 width, 9-13 top
         ' and 14-18 left. From char 19 on, each column width takes 3 chars, matching what

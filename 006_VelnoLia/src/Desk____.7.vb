@@ -49,7 +49,7 @@ Partial Public Class Desk특수업종
     ''' Saves window bounds, panel height and every column width as one fixed-width string, in the
     ''' field order that sc읽기 parses.
     ''' </summary>
-    Private Sub fm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub fm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If e6EgGHlmH(4416) Then Return
         Dim str As String
         Dim i As Integer
@@ -89,7 +89,7 @@ Partial Public Class Desk특수업종
     ''' With KeyPreview set in fm_Load, Escape reaches the form even when a child control has focus,
     ''' and Close still runs fm_FormClosing so the layout is saved.
     ''' </summary>
-    Private Sub fm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub fm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case (e.KeyCode)
             Case Keys.Escape
                 e.Handled = True
@@ -97,7 +97,7 @@ Partial Public Class Desk특수업종
         End Select
     End Sub
 
-    Private Sub fm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub fm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If e6EgGHlmH(4420) Then Return
         KeyPreview = True
         If p거래처코드 = 0 Then

@@ -206,7 +206,7 @@ Partial Public Class Desk통화관리창
     Private m테이블6 As System.Data.DataTable
     Private m문자열13 As String
     Private m문자열14 As String
-    Private megaLock As MegaLock_LED_test
+    Private 자동알림 As MegaLock_LED_test
 
     Private m문자열목록10() As String
     Private m문자열15 As String

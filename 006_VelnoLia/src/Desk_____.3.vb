@@ -25,17 +25,18 @@ Partial Public Class Desk통화관리창
     ''' <summary>
     ''' On close, F모두끄기 is called on this flasher and then it is disposed.
     ''' </summary>
-    Private flasher As MegaLock_LED_test
+    Private flasher As New MegaLock_LED_test
 
     ''' <summary>
-    ''' Calls F모두끄기 on the flasher, then assigns this form to the flasher's MyFlashForm.
+    ''' Last step of j폼로드: turns every LED of the flasher off and makes this form the one the
+    ''' flasher's blinking flashes (MyFlashForm).
     ''' </summary>
-    Private Sub Desk통화관리창_Closing(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub j통화관리창_로드(ByVal sender As Object, ByVal e As System.EventArgs)
         flasher.F모두끄기()
         flasher.MyFlashForm = Me
     End Sub
 
-    Private Sub Desk통화관리창_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Desk통화관리창_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' When this check returns False, the handler returns at once. The threads keep running,
         ' the tray icons stay and nothing is saved.
         If StringTable.Save_log_Dic(4280) = False Then Exit Sub

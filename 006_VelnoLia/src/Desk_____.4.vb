@@ -5,6 +5,22 @@ Partial Public Class Desk통화관리창
     Inherits System.Windows.Forms.Form
 
     Dim jft As String
+    Dim jfu As Object(,)                '내선 목록: 버튼, 내선번호, 아이디 ...
+    Dim jfp, jfq As String              '화면 설정값, 그중 19번째 문자부터
+    Dim jfy As Integer()                '라인별 건수
+    Dim jfz As String()                 '라인별 내선번호
+    Dim jfh, jhv As Integer
+    Dim jhc, jid, jie As String
+    Dim jge, jhy, jhz, jia, jib, jic As DataTable
+    Dim jfl, jgs, jgt, jgu As Boolean
+    Dim jfm, jfo, jgw, jgz, jhb, jhd As String
+    Dim jfr As String = "통화관리창"    '화면 설정키 (jfq)
+    Dim jfs As String = ""              '화면 설정 기본값
+    Dim jga, jgb As String()            '라인별 이름, 비고 (jfu 3, 5열)
+    Dim jgg, jgh As Button()
+    Dim jgk, jgl As String()            '상태 코드 목록
+    Dim jha, jhf As Integer
+    Dim jhw As System.Threading.Thread
     ''' <summary>
     ''' The arrays jfv, jfw, jfx, jgc and jgd are indexed in parallel by line n: jfv holds the
     ''' line's button, jfw the number written as the call's target, jfx the code compared with

@@ -88,7 +88,7 @@ Public Class Desk직원게시판
     Dim xROW_COUNT As Integer
     Dim x예비 As Integer
 
-    Private Sub Desk직원게시판_FormClosed(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Desk직원게시판_FormClosed(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
 
@@ -97,7 +97,7 @@ Public Class Desk직원게시판
     ''' characters per column: the same slots 화면조정 reads back. With 8 columns that is 4+4+5+5+24 =
     ''' 42 characters.
     ''' </summary>
-    Private Sub Desk직원게시판_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Desk직원게시판_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restoring the normal state first means the saved size and position are those of the
         ' restored window, not of a maximized or minimized one.
         Me.WindowState = FormWindowState.Normal
@@ -123,7 +123,7 @@ Public Class Desk직원게시판
     ''' Setup order matters. fp정의 defines the grids' columns before 화면조정 applies saved widths to
     ''' them, and 화면조정 runs before the first fp읽기 fills them.
     ''' </summary>
-    Private Sub Desk직원게시판_Load(ByVal a As Object, ByVal b As System.EventArgs)
+    Private Sub Desk직원게시판_Load(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
 
         ' KeyPreview lets the form see keys before the focused control does, which the Space,
         ' Enter, F2 and Escape shortcuts rely on.
@@ -1010,7 +1010,7 @@ Public Class Desk직원게시판
         End If
     End Sub
 
-    Private Sub Desk직원게시판_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Desk직원게시판_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             ' "Keys.Space And Not xTextMode" is a bitwise And. When xTextMode is False, Not gives
             ' True (-1) and the value stays Space; when it is True, Not gives 0, which matches no
@@ -1027,7 +1027,7 @@ Public Class Desk직원게시판
         End Select
     End Sub
 
-    Private Sub Desk직원게시판_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Desk직원게시판_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True

@@ -38,7 +38,7 @@ Partial Public Class Desk용지주문관리
     Dim xPOSFPPOS As fp유틸
     Dim xPOS계좌조회 As fp유틸
 
-    Private Sub Desk용지주문관리_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Desk용지주문관리_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
     End Sub
 
     ''' <summary>
@@ -46,7 +46,7 @@ Partial Public Class Desk용지주문관리
     ''' an edit is in progress, so the user is asked what to do. Yes saves first and then closes. No
     ''' closes without saving. Cancel, or closing the message box, stops the close and skips F종료처리.
     ''' </summary>
-    Private Sub Desk용지주문관리_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Desk용지주문관리_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = FormWindowState.Normal
         If bt저장보내기.Visible Then
             Select Case MsgBox("수정 작업이 완료되지 않았습니다. " + vbCrLf + "지금 종료하시면, 저장되지 않습니다.", MsgBoxStyle.YesNoCancel, "종료전 확인")
@@ -66,7 +66,7 @@ Partial Public Class Desk용지주문관리
     ''' definitions are built, then columns are styled, and only after that are widths applied, view
     ''' options set and the timer started.
     ''' </summary>
-    Private Sub Desk용지주문관리_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Desk용지주문관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         x질문과답변화면 = True
         Me.ContextMenu = ctFAQ
 

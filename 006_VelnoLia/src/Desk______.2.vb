@@ -48,7 +48,7 @@ Partial Public Class Desk서비스메신저
     ''' <summary>
     ''' The tray icon is hidden here so it does not remain after the form has closed.
     ''' </summary>
-    Private Sub Desk서비스메신저_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Desk서비스메신저_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         NotifyIcon1.Visible = False
     End Sub
     ''' <summary>
@@ -56,7 +56,7 @@ Partial Public Class Desk서비스메신저
     ''' close then runs the one-time cfgQNA check, saves the layout and clears the open-screen flag
     ''' that Load set.
     ''' </summary>
-    Private Sub Desk서비스메신저_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Desk서비스메신저_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The window is put back to Normal before 화면정보저장 runs at the end of this handler.
         Me.WindowState = FormWindowState.Normal
         If bt저장.Visible = True Then
@@ -88,7 +88,7 @@ Partial Public Class Desk서비스메신저
     ''' Each tick re-enables the average-time label. Load starts this timer as one of its last
     ''' steps.
     ''' </summary>
-    Private Sub Desk서비스메신저_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Desk서비스메신저_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         config.x질문과답변화면 = True
         '보조창모드일경우 자동갱신해제
         If is보조창모드 Then
@@ -169,8 +169,8 @@ Partial Public Class Desk서비스메신저
         fpS.Protect = True ''''보호
         fpS.OperationMode = OperationMode.Normal
         fpS.DefaultStyle.Locked = True
-        fpS.SelectionPolicy = SelectionPolicy.Single
-        fpS.SelectionUnit = SelectionUnit.Row
+        fpS.SelectionPolicy = Model.SelectionPolicy.Single
+        fpS.SelectionUnit = Model.SelectionUnit.Row
         fpS.ColumnHeader.Rows.Item(0).HorizontalAlignment = CellHorizontalAlignment.Left
         fpS.ColumnHeader.Rows.Item(0).CellType = util_Farpoint.TxtCell
 

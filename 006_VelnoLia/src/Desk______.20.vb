@@ -18,7 +18,7 @@ Partial Public Class Desk용지주문관리
         ' The buttons are put back to their default, mostly disabled state before any parsing, so
         ' an early exit never leaves a previous order's button state enabled.
         bt입금선택.Enabled = True
-        ibo = New Collection
+        c거래처정보 = New Collection
         bt용지승인.Text = "입금확인" : bt용지승인.ForeColor = Color.Green : bt용지승인.Enabled = False
         bt전자계산서.Text = "전자서명" : bt전자계산서.ForeColor = Color.Red : bt전자계산서.Enabled = False
         bt매출전표.Text = "배송상차" : bt매출전표.ForeColor = SystemColors.ControlText : bt매출전표.Enabled = False

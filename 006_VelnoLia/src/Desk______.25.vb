@@ -41,7 +41,7 @@ Partial Public Class Desk용지택배승인
     ''' <summary>
     ''' Saves the window bounds and every column width as one fixed-width string under the key iim.
     ''' </summary>
-    Private Sub Desk용지택배승인_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Desk용지택배승인_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If StringDecoder.IsBlocked(3852) = True Then Exit Sub
         ' Restores the window first, so the saved height, width, top and left are the normal
         ' bounds rather than those of a maximized or minimized window.
@@ -66,10 +66,10 @@ Partial Public Class Desk용지택배승인
     Dim iiq As System.Collections.ArrayList
     ''' <summary>
     ''' Sets up the pickers, delete rights and licence check, then builds the grid, restores the
-    ''' layout and finally calls iiy. The grid must be defined before any column is looked up or
+    ''' layout and finally calls search. The grid must be defined before any column is looked up or
     ''' resized.
     ''' </summary>
-    Private Sub Desk용지택배승인_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Desk용지택배승인_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If StringDecoder.IsBlocked(3856) = True Then Exit Sub
         Me.KeyPreview = True
         Me.cb발송완료.DataSource = ihv
@@ -217,10 +217,11 @@ Partial Public Class Desk용지택배승인
         End If
         Me.FpS.Columns(iit.pos(StringDecoder.GetString(836088), 1, 1)).Visible = False
         Me.FpS.Columns(iit.pos(StringDecoder.GetString(836098), 1, 1)).Visible = False
-        ' iii is set before the layout is restored and before iiy is called.
+        ' iii is set before the layout is restored and before search is called.
         iii = True
+        Desk용지택배승인_Load기간(sender, e)
         창크기읽기()
-        iiy("")
+        search("")
     End Sub
 
     ''' <summary>

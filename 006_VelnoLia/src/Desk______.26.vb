@@ -444,7 +444,7 @@ Partial Public Class Desk용지택배승인
     ''' <summary>
     ''' Escape closes the form; every other key is left unhandled.
     ''' </summary>
-    Private Sub Desk신청의뢰_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Desk신청의뢰_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True

@@ -104,9 +104,9 @@ Partial Public Class Desk용지택배승인
 				End With
 			End If
 		Next
-		' Clears iio and makes the same iiy call the refresh button makes.
+		' Clears iio and makes the same search call the refresh button makes.
 		iio = False
-		Call iiy("")
+		Call search("")
 	End Sub
 	''' <summary>
 	''' Builds a one- or two-letter Excel column name by treating an exact multiple of 26 as Z of
@@ -127,7 +127,7 @@ Partial Public Class Desk용지택배승인
 		End If
 	End Function
 	Private Sub bt새로고침_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt새로고침.Click
-		Call iiy("")
+		Call search("")
 	End Sub
 	Private Sub bt송장번호불러오기_Click(ByVal sender As System.Object, ByVal ea As System.EventArgs) Handles bt송장번호불러오기.Click
 		Dim Fdlg As New OpenFileDialog
@@ -248,7 +248,7 @@ Partial Public Class Desk용지택배승인
 		' SMS rows are queued only after the commit succeeds; a failure above exits before this
 		' call.
 		F택배엑셀파일_로그(al)
-		Call iiy("")
+		Call search("")
 	End Sub
 	''' <summary>
 	''' Inserts one row per queued entry into SMS발송리스트. OleDb binds ? placeholders by position, so

@@ -89,7 +89,7 @@ Partial Public Class Desk용지택배승인
     ''' year-month-day display and a lower bound from config.svSTARTYEAR, and the range is set from
     ''' x가상시계 in the same way bt금월 sets it.
     ''' </summary>
-    Private Sub Desk용지택배승인_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Desk용지택배승인_Load기간(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If iii = False Then Exit Sub
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yyyy-MM-dd"
@@ -180,8 +180,8 @@ Partial Public Class Desk용지택배승인
     End Sub
 
     Private Sub ck주문발송_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ck주문발송.CheckedChanged
-        ' Each tick change reloads the grid through FillFp with an empty argument.
-        FillFp("")
+        ' Each tick change reloads the grid through search with an empty argument.
+        search("")
     End Sub
 
     ''' <summary>

@@ -193,7 +193,7 @@ Partial Public Class Desk전자충전관리
     ''' width. The layout is saved only when it differs from inm, but the two filter flags are
     ''' always saved, e.g. both checked gives "11".
     ''' </summary>
-    Private Sub iqp()
+    Private Sub fn윈도우닫기시()
         If 1 = 1 Then
 
 

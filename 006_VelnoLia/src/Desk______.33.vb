@@ -129,7 +129,7 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Esc closes the form and marks the key as handled, so no other control receives it.
     ''' </summary>
-    Private Sub ire(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs)
+    Private Sub ire(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim key As System.Windows.Forms.Keys = b.KeyCode
         If key = Keys.Escape Then
             b.Handled = True

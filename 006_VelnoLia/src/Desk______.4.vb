@@ -7,7 +7,7 @@ Partial Public Class Desk서비스메신저
     ''' (conn) and one command (cmd) serve the detail query, the customer query and the obs updates,
     ''' and conn is closed at the end.
     ''' </summary>
-    Private Sub F선택정보표시()
+    Private Sub F입력내용세팅()
         F입력창초기화()
         Dim index As Integer = fpS.ActiveRowIndex
         ' index is read from ActiveRowIndex first; an empty grid leaves the form cleared by
@@ -15,8 +15,8 @@ Partial Public Class Desk서비스메신저
         If fpS.RowCount = 0 Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
-        선택번호 = CInt(fpS.Cells(index, 열위치.pos("번호", True, True)).Value)
-        업체명 = fpS.Cells(index, 열위치.pos("업체명", True, True)).Text
+        선택번호 = CInt(fpS.Cells(index, hqk.pos("번호", True, True)).Value)
+        업체명 = fpS.Cells(index, hqk.pos("업체명", True, True)).Text
 
         ' This connection stays open for the rest of the method and is closed either on an error
         ' exit or after all updates have run.
@@ -64,8 +64,8 @@ Partial Public Class Desk서비스메신저
             ' The cached list row with the same seq gets the freshly read title, admin, bigo2,
             ' person and gubun. This keeps the list in step with the database without reloading
             ' it. Exit For stops at the first match.
-            For ax As Integer = 0 To 목록테이블.Rows.Count - 1
-                Dim dr As DataRow = 목록테이블.Rows(ax)
+            For ax As Integer = 0 To hqd.Rows.Count - 1
+                Dim dr As DataRow = hqd.Rows(ax)
                 If 선택번호 = dr("seq") Then
                     dr("title") = dt.Rows(0)("title")
                     dr("admin") = dt.Rows(0)("admin")
@@ -176,14 +176,14 @@ Partial Public Class Desk서비스메신저
                 ' The 사업자번호 cell is coloured as follows: orange when the matched obs starts with
                 ' "D", red for any other match, and white on black when newkizok has no such bno.
                 If drLEFT(dt2.Rows(0)("obs"), 1) = "D" Then
-                    fpS.Cells(index, 열위치.pos("사업자번호", True, True)).BackColor = Color.Orange
+                    fpS.Cells(index, hqk.pos("사업자번호", True, True)).BackColor = Color.Orange
                 Else
-                    fpS.Cells(index, 열위치.pos("사업자번호", True, True)).BackColor = Color.Red
+                    fpS.Cells(index, hqk.pos("사업자번호", True, True)).BackColor = Color.Red
                 End If
-                fpS.Cells(index, 열위치.pos("사업자번호", True, True)).ForeColor = Color.White
+                fpS.Cells(index, hqk.pos("사업자번호", True, True)).ForeColor = Color.White
             Else
-                fpS.Cells(index, 열위치.pos("사업자번호", True, True)).BackColor = Color.White
-                fpS.Cells(index, 열위치.pos("사업자번호", True, True)).ForeColor = Color.Black
+                fpS.Cells(index, hqk.pos("사업자번호", True, True)).BackColor = Color.White
+                fpS.Cells(index, hqk.pos("사업자번호", True, True)).ForeColor = Color.Black
             End If
 
         End If
@@ -191,9 +191,9 @@ Partial Public Class Desk서비스메신저
 
         If fpS.RowCount = 0 Then Exit Sub
         ' In 보조창모드 the search box is left alone; otherwise it takes the row's business number.
-        If is보조창모드 = False Then tb검색.Text = fpS.Cells(index, 열위치.pos("사업자번호", True, True)).Text
+        If is보조창모드 = False Then tb검색.Text = fpS.Cells(index, hqk.pos("사업자번호", True, True)).Text
 
-        lb첨부파일.Text = fpS.Cells(index, 열위치.pos("첨부파일", True, True)).Text
+        lb첨부파일.Text = fpS.Cells(index, hqk.pos("첨부파일", True, True)).Text
         ToolTip1.SetToolTip(lb첨부파일, lb첨부파일.Text)
 
         Dim dtCust As DataTable = Nothing
@@ -233,7 +233,7 @@ Partial Public Class Desk서비스메신저
                 If SUBS(업체전화, 1, 1) = "D" Then
                     cmd.CommandText = "update newtkizok set obs='D'+ obs where seq=" & 선택번호
                     cmd.ExecuteNonQuery()
-                    fpS.Cells(index, 열위치.pos("업체명", True, True)).ForeColor = Color.Black
+                    fpS.Cells(index, hqk.pos("업체명", True, True)).ForeColor = Color.Black
                 End If
 
                 ' trade is chosen by the first custno character. A custno starting with any letter
@@ -317,7 +317,7 @@ Partial Public Class Desk서비스메신저
                     lb사용제품.Text = ""
                     cmd.CommandText = "update newtkizok set obs='마'+ obs where seq=" & 선택번호
                     cmd.ExecuteNonQuery()
-                    fpS.Cells(index, 열위치.pos("업체명", True, True)).ForeColor = Color.Red
+                    fpS.Cells(index, hqk.pos("업체명", True, True)).ForeColor = Color.Red
                 End If
 
             End If

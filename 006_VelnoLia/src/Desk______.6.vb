@@ -206,9 +206,9 @@ Partial Public Class Desk서비스메신저
         End If
 
         If is보조창모드 = True Then
-            Call db새로고침(p초기검색모드)
+            Call 새로고침(p초기검색모드)
         Else
-            Call db새로고침(-1)
+            Call 새로고침(-1)
         End If
 
 
@@ -358,9 +358,9 @@ Partial Public Class Desk서비스메신저
     Private Sub bt새로고침_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt새로고침.Click
 
         If is보조창모드 = True Then
-            Call db새로고침(p초기검색모드)
+            Call 새로고침(p초기검색모드)
         Else
-            Call db새로고침(-1)
+            Call 새로고침(-1)
         End If
         ' Auto refresh is checked only when "manual after refresh" is unchecked and the checkbox
         ' is visible. The comparison is evaluated before And, then the result is assigned.

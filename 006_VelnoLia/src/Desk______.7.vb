@@ -278,9 +278,9 @@ Partial Public Class Desk서비스메신저
         rtn = UtilWebService.NoneQryHome(Sqls, S)
 
         If is보조창모드 Then
-            hry(-2)
+            새로고침(-2)
         Else
-            hry(-1)
+            새로고침(-1)
         End If
 
         lb평균처리시간라벨.Enabled = True
@@ -289,12 +289,12 @@ Partial Public Class Desk서비스메신저
     Private Sub htu(ByVal a As Object, ByVal b As EventArgs)
         ck자동갱신.Checked = ck자동갱신.Visible
 
-        hry(-1)
+        새로고침(-1)
 
     End Sub
 
     Private Sub htv(ByVal a As Object, ByVal b As EventArgs)
-        hry(-2)
+        새로고침(-2)
 
     End Sub
 
@@ -303,7 +303,7 @@ Partial Public Class Desk서비스메신저
         hpl = Now
         If b.KeyCode = Keys.Return Then
             ck자동갱신.Checked = False
-            hry(0)
+            새로고침(0)
         End If
 
     End Sub

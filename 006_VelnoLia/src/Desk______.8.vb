@@ -43,14 +43,14 @@ Partial Public Class Desk서비스메신저
         ' records.
         If config.OCommMsgBank.is레코드읽기요청("서비스") Then
             Me.Focus()
-            bt갱신_Click()
+            새로고침()
         End If
 
         ' Auto-refresh is turned off around the refresh and back on afterwards. The saved flag is
         ' cleared so each save from an auxiliary window causes one refresh.
         If W2 And Not is보조창모드 And config.is보조메신저_저장OK And Not bt저장.Visible Then
             Me.ck자동갱신.Checked = False
-            bt갱신_Click()
+            새로고침()
             config.is보조메신저_저장OK = False
             Me.ck자동갱신.Checked = True
         End If
@@ -75,7 +75,7 @@ Partial Public Class Desk서비스메신저
 
 
     Private Sub vrm알림표시() Handles bt상호새로고침.Click
-        bt검색_Click(-2)
+        새로고침(-2)
     End Sub
 
     ''' <summary>
@@ -190,7 +190,7 @@ Partial Public Class Desk서비스메신저
         config.OCommMsgBank.Which메신저 = "입금검색"
         config.OCommMsgBank.autokeyQNA = p_수정번호
 
-        config.OCommMsgBank.계좌검색열_상호 = fpS.Cells(nRows, fp.pos("상호", True, True)).Text
+        config.OCommMsgBank.계좌검색열_상호 = fpS.Cells(nRows, hqk.pos("상호", True, True)).Text
         config.OCommMsgBank.계좌검색열_품명 = get품명()
 
         util.F독립폼관리(New DeskTeltaDex, "", False, False)
@@ -307,11 +307,11 @@ Partial Public Class Desk서비스메신저
         ' Works only on the active row; an empty grid is already rejected above for the "" case.
         row = fpS.ActiveRowIndex
 
-        iCol = CInt(fpS.Cells(row, fp.pos("코드", True, True)).Text)
-        the_order_str = fpS.Cells(row, fp.pos("세부내역", True, True)).Text
+        iCol = CInt(fpS.Cells(row, hqk.pos("코드", True, True)).Text)
+        the_order_str = fpS.Cells(row, hqk.pos("세부내역", True, True)).Text
 
-        Dim an상호 As String = fpS.Cells(row, fp.pos("상호", True, True)).Text
-        Dim an상세번호 As String = fpS.Cells(row, fp.pos("상세번호", True, True)).Text
+        Dim an상호 As String = fpS.Cells(row, hqk.pos("상호", True, True)).Text
+        Dim an상세번호 As String = fpS.Cells(row, hqk.pos("상세번호", True, True)).Text
 
         the_order = New COrderMsn
         the_order.Decoding(the_order_str)
@@ -409,7 +409,7 @@ Partial Public Class Desk서비스메신저
         End With
 
         ' Reloads the grid after the order is handed off.
-        bt갱신_Click()
+        새로고침()
 
         lb평균처리시간라벨.Enabled = True
 

@@ -42,8 +42,8 @@ Partial Public Class Desk서비스메신저
         Dim index As Integer = fpS.ActiveRowIndex
         ' Both values come from the active row; the first is passed to XBROW as its third
         ' argument.
-        Dim cur_쇼핑몰이름 As String = fpS.Cells(index, Me.fp.pos("쇼핑몰번호", True, True)).Text
-        Dim cur_주문번호 As String = fpS.Cells(index, Me.fp.pos("외부주문번호", True, True)).Text
+        Dim cur_쇼핑몰이름 As String = fpS.Cells(index, Me.hqk.pos("쇼핑몰번호", True, True)).Text
+        Dim cur_주문번호 As String = fpS.Cells(index, Me.hqk.pos("외부주문번호", True, True)).Text
 
 
         Dim xBrow1 As New XBROW("전자충전권WEB작성", False, cur_쇼핑몰이름, "")
@@ -190,7 +190,7 @@ Partial Public Class Desk서비스메신저
         '질문내용변환
 
         Dim dbConn As New OleDb.OleDbConnection(HostConnStr)
-        현재선택지번호 = fpS.Cells(index, Me.fp.pos("id", True, True)).Value
+        현재선택지번호 = fpS.Cells(index, Me.hqk.pos("id", True, True)).Value
         ' The id read from the sheet is concatenated straight into the SQL.
         Dim sql As String = "" & _
         "SELECT * FROM 원장 WHERE ID=" & 현재선택지번호
@@ -418,7 +418,7 @@ Partial Public Class Desk서비스메신저
         index = fpS.ActiveRowIndex
         ' The id column's text is converted to Integer and passed to the admin page as the rg
         ' query value.
-        Dim id호출변수 As Integer = fpS.Cells(index, fp.pos("id", True, True)).Text
+        Dim id호출변수 As Integer = fpS.Cells(index, hqk.pos("id", True, True)).Text
         Dim url As String = "http://admin.example/Adm/sms전송.aspx?command=33&rg=" & id호출변수
 
         System.Diagnostics.Process.Start("explorer.exe", url)

@@ -332,7 +332,7 @@ Partial Public Class Desk용지주문관리
         ck자동갱신.Checked = ck자동갱신.Visible
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True

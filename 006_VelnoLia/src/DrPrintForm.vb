@@ -10,6 +10,7 @@
 ''' dialogs rerun tDrInit, SetPrintHeight and Draw so the preview matches the new settings.
 ''' </summary>
 Public Class DrPrintForm
+    Private Const SET_SIMPLE As String = "0" '확인출력일자 기본값: 0 = 날짜,시간,페이지 모두 인쇄
     Public aDBF_STRU As Array(,), aDBF_REC As Array(,), aDBF As Array(,)
     
     ''' <summary>

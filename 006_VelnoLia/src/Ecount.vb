@@ -40,9 +40,9 @@ Partial Public Class ILMAIN
     Private Sub ctm라인정보_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ctm라인정보.Click
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(10128) Then
             Dim 둘째값, 첫째값 As Integer
-            ' The active row index goes through L3, and that result goes through L1, before any
+            ' The active row index goes through woe, and that result goes through L1, before any
             ' cell is read; every field in the message comes from that one resulting row.
-            Dim 실제행 As Integer = L3(fpS.ActiveRowIndex)
+            Dim 실제행 As Integer = woe(fpS.ActiveRowIndex)
             첫째값 = CInt(fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871420), True, True)).Value)
             둘째값 = CInt(fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871432), True, True)).Value)
             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871444) & fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871458), True, True)).Value & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871468) & _
@@ -75,7 +75,7 @@ Partial Public Class ILMAIN
         ActiveRow = fpS.ActiveRowIndex
 
         바닥줄 = util.BooIF(util.drMOD(ActiveRow, 2) = 0, True, False)
-        실제행 = L3(ActiveRow)
+        실제행 = woe(ActiveRow)
 
         ' The record's 구분 value also drives isACC in the odd-row branch.
         col구분 = fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871674), True, True)).Value
@@ -103,13 +103,13 @@ Partial Public Class ILMAIN
                     If isACC(col구분) Then
                         m계산서출력()
                     Else
-                        m설명폭이()
+                        wpv()
                     End If
                 Case f2.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871728), True, True)
                     If isACC(col구분) Then
                         m영세율()
                     Else
-                        m설명폭이()
+                        wpv()
                     End If
             End Select
         End If

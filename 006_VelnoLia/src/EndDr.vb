@@ -172,6 +172,6 @@ Public Class EndDr
     End Sub
 
     Private Sub EndDr_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        F창최소화(False)
+        XMEMO.F창최소화(False)
     End Sub
 End Class

@@ -4,12 +4,16 @@
 ''' and rows 1 upward hold one field each, addressed by row number. Every function here first tests
 ''' the module-level flag CancelSW and, when it is set, leaves through Exit Function. The Object
 ''' builders and NewFreeForm then return Nothing and CHK_FORM returns False, so callers must check
-''' for that before indexing the result.
+''' for that before indexing the result. The builders are Shared members of a class, reached as
+''' FreeFormUtil_Web.X, so that their names do not clash with FreeFormUtil's.
 ''' </summary>
-Module FreeFormUtil_Web
+NotInheritable Class FreeFormUtil_Web
+
+    ' Set to stop the builders: each then leaves before building its table.
+    Public Shared CancelSW As Boolean = False
 
     '-------------------------------------------------------------------
-    Public Function F016_청구서견적서(ByVal oDr As Dr_Web, ByVal nForm As Integer) As Object
+    Public Shared Function F016_청구서견적서(ByVal oDr As Dr_Web, ByVal nForm As Integer) As Object
 
         ' Visual Basic bounds are inclusive, so this is a 52 by 6 table: rows 0 to 51 and columns
         ' 0 to 5. Row 0 uses only column 0. For rows 1 to 51, column 1 starts as a two-space
@@ -396,7 +400,7 @@ Module FreeFormUtil_Web
     End Function
 
     '---------------------------------------------------------------
-    Public Function F024_거래명세표날짜란(ByVal oDr As Dr_Web) As Object  '5페이지용
+    Public Shared Function F024_거래명세표날짜란(ByVal oDr As Dr_Web) As Object  '5페이지용
         ' This is a 53 by 4 table: rows 0 to 52 and columns 0 to 3. Column 1 holds a placeholder
         ' or a name, column 2 a cell and column 3 a width. There is no picture column and no copy
         ' step, so the positions are returned exactly as written.
@@ -634,7 +638,7 @@ Module FreeFormUtil_Web
     End Function
 
     '---------------------------------------------------------------
-    Public Function F022_거래명세표품목란_단위란(ByVal oDr As Dr_Web) As Object '5페이지용
+    Public Shared Function F022_거래명세표품목란_단위란(ByVal oDr As Dr_Web) As Object '5페이지용
         ' This table has 86 rows (0 to 85) and 5 columns (0 to 4), laid out like the quote table
         ' without its fifth column. It has no copy step, so column 2 keeps the positions.
         Dim FormF22(85, 4) As Object
@@ -1100,7 +1104,7 @@ Module FreeFormUtil_Web
     End Function
 
     '-----------------------------------------------------------
-    Public Function F002_미수미지급현황(ByVal oDr As Dr_Web) As Object
+    Public Shared Function F002_미수미지급현황(ByVal oDr As Dr_Web) As Object
         ' This is the largest table, 131 rows by 6 columns (rows 0 to 130, columns 0 to 5). Column
         ' 5 is a second format slot, used only in rows 32, 47 and 48.
         Dim FormF02(130, 5) As Object
@@ -1948,7 +1952,7 @@ Module FreeFormUtil_Web
     End Function
 
     '---------------------------------------------------------------
-    Public Function F045_품목매출순위표(ByVal oDr As Dr_Web) As Object     '2페이지용
+    Public Shared Function F045_품목매출순위표(ByVal oDr As Dr_Web) As Object     '2페이지용
         ' This table has 23 rows by 5 columns. Column 2 holds a picture from oDr (xxPICPR,
         ' xxPICGUM, xxPICEA, xxPIC박스 or xxPICVAT) instead of a cell, column 3 a width, and column
         ' 4 a format that mostly ends in %s. Rows 1 to 5, 11 and 16 have neither picture nor
@@ -2109,7 +2113,7 @@ Module FreeFormUtil_Web
     End Function
 
     '--------------------------------------------------------------------
-    Public Function F037_거래처원장세부(ByVal oDr As Dr_Web, ByVal nForm As Integer) As Object
+    Public Shared Function F037_거래처원장세부(ByVal oDr As Dr_Web, ByVal nForm As Integer) As Object
         ' This table has 62 rows by 4 columns. Column 2 holds a picture (oDr.xxPICEA, oDr.xxPICPR,
         ' oDr.GUMPIC) or an empty string. Column 3 holds either a one-character string or, in rows
         ' 52 to 57, the integer 10, so it mixes String and Integer and must be read as Object.
@@ -2453,7 +2457,7 @@ Module FreeFormUtil_Web
 
     End Function
     '-------------------------------------------------------------------------
-    Public Function CHK_FORM(ByVal PR_EA As Integer, ByVal FORM_EA As Integer, ByVal PR_LOAD As String, Optional ByRef cErrMsg As String = "") As Boolean
+    Public Shared Function CHK_FORM(ByVal PR_EA As Integer, ByVal FORM_EA As Integer, ByVal PR_LOAD As String, Optional ByRef cErrMsg As String = "") As Boolean
 
         Dim FORM_NO, I As Integer
 
@@ -2501,7 +2505,7 @@ Module FreeFormUtil_Web
     End Function
 
     '---------------------------------------------------------------------------
-    Public Function NewFreeForm(ByVal PR_EA As Integer, ByVal PR_LOAD As String) As String
+    Public Shared Function NewFreeForm(ByVal PR_EA As Integer, ByVal PR_LOAD As String) As String
         ' FORM_NO carries each number read from the two-character layout.
         Dim FORM_NO As Integer
         ' PP_LOAD accumulates the converted string, starting from an empty string.
@@ -2538,4 +2542,4 @@ Module FreeFormUtil_Web
 
     End Function
 
-End Module
+End Class

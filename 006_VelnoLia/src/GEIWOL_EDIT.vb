@@ -204,7 +204,7 @@ Public Class GEIWOL_EDIT
         bt확인_Click(sender, e)
     End Sub
 
-    Private Sub bt확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt확인.Click
         Dim con As OleDbConnection
         Dim i, ix, index, indexGK계정 As Integer
         Dim sumCHA, sumDAE, sumIWOLCHA, sumIWOLDAE As Decimal

@@ -27,8 +27,8 @@ Partial Public Class GURDAY
 
             ' When the cfg101/cfg102 setting is 0, the result form opens inside the main MDI
             ' window; otherwise it opens as a separate window.
-            If cfg숫자("cfg101", "cfg102", "") = 0 Then n출력폼.MdiParent = config.n메인폼
-            Me.n출력폼.Show()      '결과 출력
+            If cfg숫자("cfg101", "cfg102", "") = 0 Then uhu.MdiParent = config.n메인폼
+            Me.uhu.Show()      '결과 출력
 
             ' When the cfg103/cfg104 setting is 0, focus returns to the customer box, ready for
             ' the next request.
@@ -109,11 +109,12 @@ Partial Public Class GURDAY
     ''' <summary>
     ''' A fresh frmPRINT is created for each run and registered in config.al독립폼.
     ''' </summary>
-    Dim n출력폼 As frmPRINT
+    Dim uhu As frmPRINT
     '-----------------------------------------------------------------------------------
     Private Sub 인쇄하기(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt인쇄.Click
         출력시작일 = DTOC(Me.dt1.Value, False, 0)
         출력종료일 = DTOC(Me.dt2.Value, False, 0)
+        uhc = 출력시작일 : uhd = 출력종료일
 
         ' If DemoCheck rejects the period, nothing is locked and no thread starts.
         If Not DemoCheck(출력시작일, 출력종료일, 출력시작년, 출력시작월, True) Then Exit Sub
@@ -125,14 +126,14 @@ Partial Public Class GURDAY
         ' Inputs are locked and 시작시간 is reset before the thread starts, so elapsed time counts
         ' from the actual start.
         Call 버튼상태(True)
-        n출력폼 = New frmPRINT() : config.al독립폼.Add(New Object() {n출력폼, ""})
+        uhu = New frmPRINT() : config.al독립폼.Add(New Object() {uhu, ""})
         th = New Thread(AddressOf 중복제거)
         th.Start()  '결과 출력
 
     End Sub
 
     '-----------------------------------------------------------------------------------
-    Private Sub 품목폼_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 품목폼_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True  '화살표키로 포커스 이동
 
         ' A cfgFCOLOR of 0 keeps the system color; any other value applies the menu color and
@@ -187,7 +188,7 @@ Partial Public Class GURDAY
 
     End Sub
     '-----------------------------------------------------------------------------------
-    Private Sub 품목폼_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub 품목폼_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The flags are rebuilt in the same five-position order that 품목폼_Load reads.
         Dim 새조건 As String
 

@@ -124,13 +124,13 @@ Partial Public Class GURDAY
             Dim da As OleDbDataAdapter = New OleDbDataAdapter(stDate, conToSqlSvr)
             da.SelectCommand.Parameters.AddWithValue("@INIT", If(Me.sv주문INIT, ""))
             da.SelectCommand.Parameters.AddWithValue("@END", If(Me.sv주문END, ""))
-            ' If any month's query fails, the connection is closed, fp주문잔량(False) is called, the
+            ' If any month's query fails, the connection is closed, 버튼상태(False) is called, the
             ' error is shown, and no report is built.
             Try
                 da.Fill(dtData)
             Catch ex As Exception
                 conToSqlSvr.Close()
-                fp주문잔량(False)
+                버튼상태(False)
                 MsgBox(ex.Message)
                 Return
             End Try
@@ -274,7 +274,7 @@ Partial Public Class GURDAY
 
             conToSqlSvr.Close()
             Me.Cursor = Cursors.Arrow
-            fp주문잔량(False)
+            버튼상태(False)
             MsgBox("해당내역이 없습니다")
             Exit Sub
         End If

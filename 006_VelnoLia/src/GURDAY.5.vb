@@ -73,7 +73,7 @@ Partial Public Class GURDAY
             da.Fill(dt)
         Catch ex As Exception
             cn.Close()
-            Call 진행표시(False)
+            Call 버튼상태(False)
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
             Exit Sub
         End Try
@@ -104,7 +104,7 @@ Partial Public Class GURDAY
             frm출력.Dispose()
             cn.Close()
             Me.Cursor = Cursors.Arrow
-            Call 진행표시(False)
+            Call 버튼상태(False)
             MsgBox("", MsgBoxStyle.OkOnly)
             Exit Sub
         End If

@@ -1,7 +1,7 @@
 Partial Public Class GURDAY
     Inherits System.Windows.Forms.Form
 
-    Private Sub uif()
+    Private Sub 중복제거()
         If ck매출매입비교.Checked = True Then
             If rd매출.Checked = True Then
                 Call uid()
@@ -41,7 +41,7 @@ Partial Public Class GURDAY
         End If
         mFRM = CInt(Val(SUBS(mLINE, 1, 2)))
         If CHK_FORM(mFRM, uht.GetUpperBound(0), mLINE, "") = False Then
-            Call uia(False)
+            Call 버튼상태(False)
             Exit Sub
         End If
 
@@ -193,7 +193,7 @@ Partial Public Class GURDAY
                 da매출.Fill(dt매출)
             Catch ex As System.Exception
                 cnn.Close()
-                Call uia(False)
+                Call 버튼상태(False)
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
@@ -274,7 +274,7 @@ Partial Public Class GURDAY
         If uhu.fpS.RowCount = 0 Then
             cnn.Close()
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            Call uia(False)
+            Call 버튼상태(False)
             MsgBox("원하는 거래처의 데이타가 없음")
             Exit Sub
         End If
@@ -286,7 +286,7 @@ Partial Public Class GURDAY
             End If
         End If
 
-        PBar1.Maximum = dt매출.Rows.Count : ugY = 0
+        PBar1.Maximum = dt매출.Rows.Count : 총건수 = 0
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
 
         Dim mPRINTSLIP, mBARCOD As Integer
@@ -296,7 +296,7 @@ Partial Public Class GURDAY
         Dim m단가, m이익 As Decimal
         Dim ror As Integer
         For ror = 0 To dt매출.Rows.Count - 1
-            ugY = ugY + 1
+            총건수 = 총건수 + 1
             dr매출 = dt매출.Rows(ror)
             mROW = dr매출("sudang")
             mFIELD = dr매출("code") : mCOL = dr매출("pnumber")
@@ -426,7 +426,7 @@ Partial Public Class GURDAY
         If uhu.fpS.RowCount = 0 Then
             uhu.Dispose() : cnn.Close()
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            Call uia(False)
+            Call 버튼상태(False)
             MsgBox("입력된것없음")
             Exit Sub
         End If
@@ -611,7 +611,7 @@ Partial Public Class GURDAY
             Next
         End If
 
-        ugZ = True
+        실행중 = True
     End Sub ' uif
 
 End Class

@@ -89,10 +89,10 @@ Partial Public Class GURDAY
     ''' </summary>
     Dim mySensu, proind As Integer
     ''' <summary>
-    ''' mySDAY and myEDAY are Strings, not Dates, so any date comparison made with them follows
+    ''' uhc and uhd are Strings, not Dates, so any date comparison made with them follows
     ''' their text format.
     ''' </summary>
-    Dim mySDAY, myEDAY As String
+    Dim uhc, uhd As String
     Dim myKind As Integer
 
     Dim mSujurate As String
@@ -106,13 +106,13 @@ Partial Public Class GURDAY
     ''' until it is given a ReDim or an assigned array, and indexing before then throws
     ''' NullReferenceException.
     ''' </summary>
-    Dim GUnach(), PPrice(), RRETURNqty(), RRetIPprice() As Decimal
+    Dim uho(), uhp(), uhq(), uhr() As Decimal
 
     Dim myMaxnet As FarPoint.Win.ComplexBorderSide
     ''' <summary>
     ''' System.Array has no element type, so reading its elements gives Object values.
     ''' </summary>
-    Dim dRa As Array
+    Dim uht As Array
     Dim dataPrint As frmPRINT '거래현항
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.

@@ -85,9 +85,9 @@ Partial Public Class GURMAN
         Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>
-    ''' Esc closes the form. No Handles clause wires this method here.
+    ''' Esc closes the form (KeyPreview lets the form see the key first).
     ''' </summary>
-    Private Sub vaq(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs)
+    Private Sub vaq(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             Case Keys.Escape 'Esc버튼 누르면 닫기
                 b.Handled = True : Me.Close()

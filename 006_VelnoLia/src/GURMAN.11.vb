@@ -319,8 +319,9 @@ Partial Public Class GURMAN
                 uvy = New ArrayList
         End Select
     End Sub
-    Private Sub vaz(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Each call lowers x모달창카운트 by exactly one; no lower bound is checked here.
+    Private Sub vaz(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+        ' Runs when the form has closed and lowers x모달창카운트 by one, undoing Load's count; no
+        ' lower bound is checked here.
         x모달창카운트 = x모달창카운트 - 1
     End Sub
 

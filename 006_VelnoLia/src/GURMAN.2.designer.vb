@@ -150,7 +150,7 @@ Partial Public Class GURMAN
             a.Cells(r, uzp.pos("XNAZIV", True)).Text = util.TRA(uya, "R1", "Kratkorocna Potrazivanja OD", -1, -1)
             a.Cells(r, uzp.pos("EAZ", True)).Text = util.TRA(uza, config.xxPICEA, "R1", -1, -1)
             a.Cells(r, uzp.pos("XKOL", True)).Text = util.TRG(uxa, config.xxPICGUM)
-            If mCust Is upw Then
+            If mCust = upw Then
                 a.Cells(r, uzp.pos("XDEP", True)).Text = ""
             Else
                 a.Cells(r, uzp.pos("XDEP", True)).Text = util.TRG(uxa, config.xxPICGUM)

@@ -11,7 +11,7 @@ Partial Public Class GURMAN
     ''' layout whenever an option is added or moved. Loading also sets colours, fills the partner
     ''' list and preselects mCust when it is above zero.
     ''' </summary>
-    Private Sub GURMAN_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GURMAN_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim gs As String = ""
         ' Position 1 holds the index zero-based, and Load adds 1, so index 2 is saved as "2" and
         ' read back as uzr 3.
@@ -59,7 +59,7 @@ Partial Public Class GURMAN
         If uzv <> gs Then cfg(uzt, gs)
         If uof IsNot Nothing Then uof.Abort()
     End Sub
-    Private Sub GURMAN_Load(ByVal a As Object, ByVal b As System.EventArgs)
+    Private Sub GURMAN_Load(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         config.x모달창카운트 += 1
         ' In a single-line If, both statements after Else run only when cfgFCOLOR is not 0, so the

@@ -5,4 +5,6 @@ Partial Class GURMAN
     Private Shared Function en(ByVal key As String) As String
         Return HiddenRuntime.eaFkVdCf4(key)
     End Function
+    Private Shared ReadOnly aGURMANid As String = HiddenRuntime.eaFkVdCf4("aGURMANid")
+    Private Shared ReadOnly F3으로설정 As String = HiddenRuntime.eaFkVdCf4("F3으로설정")
 End Class

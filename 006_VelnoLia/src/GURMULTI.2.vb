@@ -62,7 +62,7 @@ Partial Public Class GURMULTI
         End If
     End Sub
 
-    Private Sub FormTO(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormTO(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(9384) Then
         Else
             '화면모양 저장
@@ -92,7 +92,7 @@ Partial Public Class GURMULTI
 
     End Sub
 
-    Private Sub FormCH(sender As Object, e As System.EventArgs)
+    Private Sub FormCH(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Reinitializes only when no preset selection was passed, so a window prepared by F전표찾기
         ' keeps its state.
         If mAL선택.Count = 0 Then F초기화()

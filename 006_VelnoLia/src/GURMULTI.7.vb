@@ -10,7 +10,7 @@ Partial Public Class GURMULTI
     ''' follow, then every row added since nSAV_TOTROW gets the shared header and footer columns,
     ''' and finally the print is written to the work log.
     ''' </summary>
-    Private Sub vmv(ByVal conn As OleDb.OleDbConnection, ByVal RM As Integer)
+    Private Sub FP_WRITE(ByVal conn As OleDb.OleDbConnection, ByVal RM As Integer)
         ' n0거래구분 and n0거래방식 first hold the trade's own codes from the grid; the payment loop later
         ' overwrites them with each vlp entry's values.
         Dim initLine As Integer, nTotRow As Integer, i As Integer, nSAV_TOTROW As Integer, nPAGE As Integer, nDBROW As Integer, n0거래방식 As Integer, n0거래구분 As Integer, n0거래액 As Decimal, n0거래잔액 As Decimal

@@ -12,6 +12,9 @@ Partial Public Class GURMULTI
 	''' unpaid amount, print name and customer text.
 	''' </summary>
 	Dim vlp As System.Collections.ArrayList
+	Dim vlq As String = ""  '총출고액란 합산 항목
+	Dim vlr, vls, vlt, vlu, vlv, vlw, vlx, vly As Decimal
+	Dim vlz As Boolean
 	
 	'날짜
     Private Sub vmw(ByRef ParamSeq As Integer, ByRef nD行 As Integer, ByRef ParamDate As Integer, ByRef co As Integer, ByVal ParamConn As OleDbConnection)

@@ -38,22 +38,22 @@ Partial Public Class GURMULTI
         If ck발행일지정.Checked = True Then
             vc4 = DTOC4(dt발행일.Value, False)
         Else
-            vc4 = FpS.Cells(nRow검색창, pos("C4", True, True)).Text
+            vc4 = FpS.Cells(nRow검색창, vll.pos("C4", True, True)).Text
         End If
 
-        ' Every row value comes from grid row nRow검색창, and pos locates each column by name, so the
+        ' Every row value comes from grid row nRow검색창, and vll.pos locates each column by name, so the
         ' column order in the grid does not change what is read.
-        svC3명 = FpS.Cells(nRow검색창, pos("C3명", True, True)).Text
+        svC3명 = FpS.Cells(nRow검색창, vll.pos("C3명", True, True)).Text
         ' vjv is not declared here; it is form-level state written on each call and then passed to
         ' F대표비고 and ILUTIL.RECENT_DATE.
-        vjv = SUBS(FpS.Cells(nRow검색창, pos("매출처코드", True, True)).Text, 3, 10000000) '-- 매출처코드
-        nI거래처 = drVAL(FpS.Cells(nRow검색창, pos("매출처번호", True, True)).Text, True)
+        vjv = SUBS(FpS.Cells(nRow검색창, vll.pos("매출처코드", True, True)).Text, 3, 10000000) '-- 매출처코드
+        nI거래처 = drVAL(FpS.Cells(nRow검색창, vll.pos("매출처번호", True, True)).Text, True)
         ' CInt on an empty cell Value gives 0, so a row without these numbers yields 0, and the
         ' branches below treat 0 or less as absent and print a blank field instead of querying; a
         ' non-numeric value would throw.
-        nJ거래처 = CInt(FpS.Cells(nRow검색창, pos("매입처번호", True, True)).Value)
-        nSa번호 = CInt(FpS.Cells(nRow검색창, pos("", True, True)).Value)
-        nL거래처 = CInt(FpS.Cells(nRow검색창, pos("업종번호", True, True)).Value)
+        nJ거래처 = CInt(FpS.Cells(nRow검색창, vll.pos("매입처번호", True, True)).Value)
+        nSa번호 = CInt(FpS.Cells(nRow검색창, vll.pos("", True, True)).Value)
+        nL거래처 = CInt(FpS.Cells(nRow검색창, vll.pos("업종번호", True, True)).Value)
 
         ' F대표비고 returns an array; element 0 is kept as sv대표번호 and element 1 as sv대표비고.
         sv대표번호 = F대표비고(ParamConn, vjv, nL거래처, nI거래처, nJ거래처)(0)

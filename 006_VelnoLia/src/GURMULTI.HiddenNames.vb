@@ -5,4 +5,19 @@ Partial Class GURMULTI
     Private Shared Function MP_Check(ByVal n As Integer) As Boolean
         Return Not HiddenRuntime.e6EgGHlmH(n)
     End Function
+    Private Shared ReadOnly doc_SGONGS As String = HiddenRuntime.eaFkVdCf4("doc_SGONGS")
+    Private Shared ReadOnly doc_SGONG1 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG1")
+    Private Shared ReadOnly doc_SGONG2 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG2")
+    Private Shared ReadOnly doc_SGONG3 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG3")
+    Private Shared ReadOnly doc_SGONG4 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG4")
+    Private Shared ReadOnly doc_SGONG5 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG5")
+    Private Shared ReadOnly doc_SGONG6 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG6")
+    Private Shared ReadOnly doc_SGONG7 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG7")
+    Private Shared ReadOnly doc_SGONG8 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG8")
+    Private Shared ReadOnly doc_SGONG9 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG9")
+    Private Shared ReadOnly doc_SGONG10 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG10")
+    Private Shared ReadOnly doc_SGONG11 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG11")
+    Private Shared ReadOnly doc_SGONGU As String = HiddenRuntime.eaFkVdCf4("doc_SGONGU")
+    Private Shared ReadOnly TEZNET As String = HiddenRuntime.eaFkVdCf4("TEZNET")
+    Private Shared ReadOnly S거래한선 As String = HiddenRuntime.eaFkVdCf4("S거래한선")
 End Class

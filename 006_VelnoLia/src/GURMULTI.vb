@@ -4,6 +4,10 @@ Imports FarPoint.Win.Spread.CellType
 
 Partial Public Class GURMULTI
     Inherits System.Windows.Forms.Form
+    Public Sub New()
+        InitializeComponent()
+        mAL선택 = New ArrayList '선택 전표 (F전표찾기가 채움)
+    End Sub
 
     'Windows Form 디자이너에 필요합니다.
     Private vin As System.ComponentModel.IContainer

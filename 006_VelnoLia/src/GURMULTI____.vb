@@ -195,12 +195,12 @@ Partial Public Class GURMULTI
                 bankNum = CInt(util.drVAL(FpS.Cells(i, vll.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765472), True, True)).Text, True))
 
                 ' With the second output condition selected, an issue record is written for every
-                ' ticked row on the open connection, before vmu runs for that row.
+                ' ticked row on the open connection, before FpRead runs for that row.
                 If cb출력조건.SelectedIndex = 1 Then
                     Call VatUtil.F거래표발행기록(cn, jun, 거래처ID, dd, 사업장ID, bankNum, False)
                 End If
 
-                vmu(cn, i)
+                FpRead(cn, i)
 
 
             End If

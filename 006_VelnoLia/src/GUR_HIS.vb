@@ -21,6 +21,12 @@ Public Class GUR_HIS
     ''' first fill to that 순서.
     ''' </summary>
     Private i지점 As Integer '-1,0 전체지점    >0 단위지점
+
+    Public Sub New(ByVal pi지점N As Integer, ByVal pi지점 As Integer)
+        InitializeComponent()
+        i지점N = pi지점N
+        i지점 = pi지점
+    End Sub
     ''' <summary>
     ''' Stays False until the first 단가적용일자 run reaches its end. LstPart rows are built and sorted
     ''' only while it is False, so later filtered reloads leave the left list untouched.

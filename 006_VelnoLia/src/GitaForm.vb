@@ -138,7 +138,7 @@ Public Class GitaForm
                     R = menuGO.F폼존재("A34")
                     If R Is Nothing Then R = New PassLevel
                 Case 11
-                    Call MainUt.F네트워크승인()
+                    Call MainUt.F네트워크승인(False, "")
                     Cursor = Cursors.Arrow
                     Exit Sub
                 Case 12
@@ -212,7 +212,7 @@ Public Class GitaForm
                 Case 10
                     Call F독립폼관리(New PassLevel)
                 Case 11
-                    Call MainUt.F네트워크승인()
+                    Call MainUt.F네트워크승인(False, "")
                     Cursor = Cursors.Arrow
                 Case 12
                     Jr2 = New JI_RESIST
@@ -400,9 +400,9 @@ Public Class GitaForm
             as_Table.Rows.Add(as_DRow)
             as_Adp.Update(as_Table)
 
-            Initial.svWrite("SolleBexCPU", config.xCPU)
-            Initial.svWrite("ALLnew데모실상호", "")
-            Initial.svWrite("ALLnew데모실사업번호", "")
+            Initial.svWrite("SolleBexCPU", config.xCPU, False)
+            Initial.svWrite("ALLnew데모실상호", "", False)
+            Initial.svWrite("ALLnew데모실사업번호", "", False)
 
             MsgBox("데모제품 사용신청을 완료하였습니다.프로그램을 다시실행하여 주시기바랍니다.", MsgBoxStyle.Information, "신청완료!")
         Catch ex As System.Exception

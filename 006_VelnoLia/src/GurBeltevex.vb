@@ -24,7 +24,7 @@ Public Class GurBeltevex
     Private newFORM As frmPRINT
     Private DT_SKIP As DataTable
 
-    Private Sub GurBeltevex_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GurBeltevex_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim mst옵션 As String
         '출력옵션저장
         mst옵션 = ""
@@ -36,7 +36,7 @@ Public Class GurBeltevex
         If Me.loadTHREAD IsNot Nothing Then loadTHREAD.Abort()
     End Sub
 
-    Private Sub GurBeltevex_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GurBeltevex_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         If cfgFCOLOR = 0 Then
             Me.BackColor = System.Drawing.SystemColors.Control
@@ -730,11 +730,11 @@ Public Class GurBeltevex
         End If
     End Sub
 
-    Private Sub GurBeltevex_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub GurBeltevex_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If loadTHREAD IsNot Nothing Then loadTHREAD.Abort()
     End Sub
 
-    Private Sub GurBeltevex_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GurBeltevex_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True

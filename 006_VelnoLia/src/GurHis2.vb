@@ -76,6 +76,10 @@ Public Class GurHis2
     ''' index, so columns can be reordered in spFIELD.
     ''' </summary>
     Dim ckey As fp유틸
+    ' WORK values of util.fpSpread폰트 for the "FONT_PAY" layout: store the current layout, pick a font, apply the stored one.
+    Private Const EXCUTE As String = "읽기"
+    Private Const SELECT_FONT As String = "변경"
+    Private Const CURRENT As String = "적용"
     Dim al목록 As New ArrayList
     Dim al합계 As New ArrayList
 #End Region

@@ -9,6 +9,16 @@ Partial Public Class GuraeGet
     Dim tec As Integer
 
     ''' <summary>
+    ''' teb is the job text (e.g. "조회", "개인"), tec the 코드 to load (0 for a new one), ted the
+    ''' al멀티커넥션 entry and tef the 구분 index.
+    ''' </summary>
+    Public Sub New(ByVal p작업 As String, ByVal p코드 As Integer, ByVal p멀티 As Integer, ByVal p구분 As Integer)
+        MyBase.New()
+        InitializeComponent()
+        teb = p작업 : tec = p코드 : ted = p멀티 : tef = p구분
+    End Sub
+
+    ''' <summary>
     ''' Links the layout's field keys to this form's label buttons. It reads the stored "F021"
     ''' layout, or the default one, and expands it into a field table. It then loads the changed
     ''' labels and applies them to the matching buttons, composes the bank caption, and turns the

@@ -264,7 +264,7 @@ tb비고4.KeyUp
                 ImeMode = ImeMode.Alpha
         End Select
     End Sub
-    Private Sub 폼_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub 폼_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 ' Escape is marked handled and the form closes with Cancel, so a caller using
@@ -318,7 +318,7 @@ tb비고4.KeyUp
         End If
         tb비고4.Focus()
     End Sub
-    Private Sub 모달창카운트_감소(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 모달창카운트_감소(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         ' Lowers the shared counter x모달창카운트 by one on each call.
         x모달창카운트 -= 1
     End Sub

@@ -154,10 +154,10 @@ Partial Class GuraeGet
     ''' <summary>
     ''' Drops the form's reference to the PicEdit helper when the form has closed.
     ''' </summary>
-    Private Sub Form_Unload(ByVal a As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form_Unload(ByVal a As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         pic = Nothing
     End Sub
-    Private Sub Form_Unloading(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form_Unloading(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' If 이메일체크 fails, the form always stays open before any question about unsaved changes.
         If 이메일체크() = False Then b.Cancel = True : Exit Sub
         ' A close with DialogResult OK skips the question even when data was changed.
@@ -166,7 +166,7 @@ Partial Class GuraeGet
         End If
 
     End Sub
-    Private Sub 메뉴등록(ByVal a As Object, ByVal b As System.EventArgs)
+    Private Sub 메뉴등록(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         ' Each load of this form adds one to the shared modal-window counter.
         x모달창카운트 = x모달창카운트 + 1

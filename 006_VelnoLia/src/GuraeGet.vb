@@ -68,8 +68,8 @@ Partial Public Class GuraeGet
     ''' SELECT reads a single table that returns a key column. Otherwise generating those commands
     ''' throws.
     ''' </summary>
-    Dim cmd As OleDbCommand
-    Dim cb As OleDbCommandBuilder
+    Dim tdv As OleDbCommand
+    Dim tdw As OleDbCommandBuilder
 
     ''' <summary>
     ''' Each DataTable field stays Nothing until a table is assigned, so reading Rows before that
@@ -98,14 +98,15 @@ Partial Public Class GuraeGet
 
     Dim 임시문자1 As String
     Dim 임시문자2 As String
-    Dim 임시문자3 As String
+    Dim tej As String
 
     ''' <summary>
     ''' The ImeMode field starts at 0, which is ImeMode.NoControl, until a value is stored in it.
     ''' </summary>
-    Dim PreviousFormIme As ImeMode
+    Dim tek As ImeMode
     Dim PreviousFocusRectangle As Integer
-    Dim PreviousFocusLabel As Integer
+    Dim tem As Integer
+    Dim ten As Integer
 
     ''' <summary>
     ''' The field has the same name as its type and remains Nothing until an instance is assigned.
@@ -113,9 +114,8 @@ Partial Public Class GuraeGet
     Dim PicEdit As PicEdit
     ''' <summary>
     ''' The ArrayList stores items as Object, so each entry must be cast back to its own type when
-    ''' read. photoindex starts at 0, which is a valid index only after the list holds at least one
-    ''' item.
+    ''' read. teq = 1 limits the sorted display list to indexes 1 to 9.
     ''' </summary>
     Dim SelectedPhotoList As ArrayList
-    Dim photoindex As Integer
+    Dim teq As Integer
 End Class

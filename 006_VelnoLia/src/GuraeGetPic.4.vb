@@ -90,7 +90,7 @@ Partial Public Class GuraeGetPic
         Return xIdx_NO
     End Function
 
-    Private Sub FormClosing이벤트_검사등(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormClosing이벤트_검사등(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If 이메일체크() = False Then
             e.Cancel = True
             Exit Sub
@@ -102,7 +102,7 @@ Partial Public Class GuraeGetPic
         End If
     End Sub
 
-    Private Sub Load이벤트_속성등(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Load이벤트_속성등(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KeyPreview = True
         config.x모달창카운트 += 1
         If (config.cfgFCOLOR = 0) Then

@@ -14,6 +14,7 @@ Partial Public Class GuraeGetPic
 	''' Holds the 거래처 rows read by tra; tqe and tqf are separate copies of it made right after the
 	''' load.
 	''' </summary>
+	Private tqc As OleDbCommandBuilder
 	Private tqd As DataTable
 	Private tqe As DataTable
 	Private tqf As DataTable

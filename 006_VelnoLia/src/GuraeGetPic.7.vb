@@ -9,7 +9,7 @@ Partial Public Class GuraeGetPic
 
 
     '************* 버튼 클릭 *************
-    Private Sub bt저장_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장.Click
+    Private Sub tpz_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장.Click
         ' The business number is tested twice through util.IDCHECK, once with False and once with
         ' True as the first argument. Only when both calls fail is the user warned, and answering
         ' Yes lets the save go on anyway.
@@ -238,11 +238,11 @@ Partial Public Class GuraeGetPic
     ''' Both lookup buttons call the same routine; only the postal-code box and address box it fills
     ''' differ.
     ''' </summary>
-    Private Sub bt우편번호찾기1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt우편번호찾기1.Click
+    Private Sub 주소ENTER(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt우편번호찾기1.Click
         MAINUT3.ZipFind(tb우편번호1, tb주소1, True, False)
     End Sub
 
-    Private Sub bt우편번호찾기2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt우편번호찾기2.Click
+    Private Sub 주소ENTER2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt우편번호찾기2.Click
         MAINUT3.ZipFind(tb우편번호2, tb주소2, True, False)
     End Sub
     '**********************************************************************

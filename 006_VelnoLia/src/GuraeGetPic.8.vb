@@ -257,7 +257,7 @@ Partial Public Class GuraeGetPic
 
     End Sub
 
-    Private Sub 폼_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub 폼_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             ' Escape marks the key as handled, sets the Cancel result and closes the form.
             Case Keys.Escape : e.Handled = True : Me.DialogResult = System.Windows.Forms.DialogResult.Cancel : Me.Close()
@@ -313,7 +313,7 @@ Partial Public Class GuraeGetPic
         ' Focus goes back to the memo so typing continues after resizing.
         tb비고4.Focus()
     End Sub
-    Private Sub 폼_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 폼_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         ' config.x모달창카운트 is a shared count, lowered by one whenever this form closes.
         config.x모달창카운트 -= 1
     End Sub

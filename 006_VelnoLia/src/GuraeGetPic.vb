@@ -168,6 +168,15 @@ Partial Public Class GuraeGetPic
         InitializeComponent()
     End Sub
 
+    ''' <summary>
+    ''' Same arguments as GuraeGet's: the job text, the 코드 to load, the al멀티커넥션 entry and the
+    ''' 구분 index.
+    ''' </summary>
+    Public Sub New(ByVal p작업 As String, ByVal p코드 As Integer, ByVal p멀티 As Integer, ByVal p구분 As Integer)
+        Me.New()
+        tqh = p작업 : tqi = p코드 : tqj = p멀티 : tql = p구분
+    End Sub
+
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

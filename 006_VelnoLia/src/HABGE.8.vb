@@ -42,6 +42,8 @@ Partial Public Class HABGE
         Dim nSUM As Integer
         Dim strDATEA, strDATEB As String
         Dim ConnDb As OleDb.OleDbConnection
+        Dim rs As OleDb.OleDbCommand
+        Dim rd As OleDb.OleDbDataReader
 
         Dim DkA_TOTAL_TEMP As Decimal
         Dim DkA_TOTAL_NANG_TEMP As Decimal

@@ -1,7 +1,7 @@
 Partial Public Class HABGE
     Inherits System.Windows.Forms.Form
 
-    Private Sub HABGE_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HABGE_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True

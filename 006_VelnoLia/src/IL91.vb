@@ -251,7 +251,7 @@ Partial Public Class Tio전표찾기
             ' slip's junSub.
             Call MISUCHECK("", junDanWi, Nothing)
             Call F일결산표시(ParamConn, junDanWi, False)
-            apbk(False)
+            FFF검색(False)
             MsgBox("이동완료", MsgBoxStyle.Information, YEAR4(junDanWi) & "년  " & junSub)
         End With
     End Sub

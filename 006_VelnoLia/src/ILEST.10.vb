@@ -1,7 +1,7 @@
 Partial Public Class ILEST
     Inherits System.Windows.Forms.Form
 
-    Private Sub vyl(ByVal xlsPath As String, ByVal sheetName As String)
+    Private Sub ExINSHEETNAME1(ByVal xlsPath As String, ByVal sheetName As String)
         ' When xxENV.e6EgGHlmH(9664) returns True the export stops here, before any file or
         ' database connection is opened.
         If xxENV.e6EgGHlmH(9664) Then

@@ -1,7 +1,7 @@
 Partial Public Class ILEST
     Inherits System.Windows.Forms.Form
 
-    Private Sub ReplaceMarkedCells(cmd As System.Data.OleDb.OleDbCommand, table As DataTable, sheetName As String, findText As String, replaceText As String)
+    Private Sub vym(cmd As System.Data.OleDb.OleDbCommand, table As DataTable, sheetName As String, findText As String, replaceText As String)
         If U(9668) = False Then Exit Sub
 
         replaceText = STRT(replaceText, U(1814950), "")
@@ -22,7 +22,7 @@ Partial Public Class ILEST
             Next
         Next
     End Sub
-    Private Sub ClearPlaceholderCells(cmd As System.Data.OleDb.OleDbCommand, table As DataTable, sheetName As String)
+    Private Sub vyn(cmd As System.Data.OleDb.OleDbCommand, table As DataTable, sheetName As String)
         If U(9672) = False Then Exit Sub
 
         Dim i As Integer

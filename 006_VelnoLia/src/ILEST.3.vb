@@ -25,7 +25,7 @@ Partial Public Class ILEST
     ''' position on load, or every later flag shifts. The string is written under vxh only when it
     ''' differs from vxj.
     ''' </summary>
-    Private Sub ILEST_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ILEST_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim xc As String = ""
         ' Each index takes two characters, so the loader can read it back with SUBS at positions 1
         ' and 3.
@@ -88,7 +88,7 @@ Partial Public Class ILEST
 
     End Sub
 
-    Private Sub ILEST_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ILEST_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         F화면초기화()
     End Sub
 

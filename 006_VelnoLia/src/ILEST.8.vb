@@ -10,7 +10,7 @@ Partial Public Class ILEST
         dlg.ShowDialog()
     End Sub
 
-    Private Sub Form_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case System.Windows.Forms.Keys.Escape
                 ' Escape is marked handled before Close runs, so it goes no further.

@@ -9,7 +9,7 @@ Imports VelnoLia.dz.Reports
 Partial Public Class ILEST
     Inherits System.Windows.Forms.Form
 	
-    Private Sub ILE_Renamed()
+    Private Sub F한성()
         Dim vLink As OleDb.OleDbConnection
         Dim I As Integer
 
@@ -126,7 +126,7 @@ Partial Public Class ILEST
         Me.Close()
 
     End Sub
-    Private Sub EXOUT(ByVal 출력문서명 As String)
+    Private Sub F증발(ByVal 출력문서명 As String)
         Dim ws As String
         Dim ex As EX_InsertPicturesinExcel
         Dim I As Integer

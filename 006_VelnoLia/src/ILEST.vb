@@ -66,58 +66,29 @@ Partial Public Class ILEST
     ''' These Private fields are visible only inside this class. Strings start as Nothing and
     ''' numbers at 0, so code that reads them before assigning them gets those defaults.
     ''' </summary>
-    Private mv_b싱글 As Boolean
-    Private mv_b멀티 As Boolean
-    Private mv_ix As Integer
-    Private mv_s데이터 As String
-    Private mv_s작업 As String
-    Private mv_s전호번호 As String
-    Private mv_s비고 As String
-    Private mv_s사업자번호 As String
-    Private mv_s계약금 As String
-    Private mv_s중도금 As String
-    Private mv_s유효일 As String
-    Private mv_s기타 As String
-    Private mv_s기타1 As String
-    Private mv_s기타2 As String
-    Private mv_s납품예정일 As String
-    Private mv_s납품장소 As String
-    Private mv_s단가감추기 As String
-    Private mv_s영문 As String
-    Private mv_s비밀번호 As String
+    Private vxb As String
+    Private vxc As String
+    Private vxd As String
+    Private vxe As String
+    Private vxf As String
+    Private vxg As String
 
-    ''' <summary>
-    ''' Declaring this field does not create a frmPRINT form; it is Nothing until an instance is
-    ''' assigned.
-    ''' </summary>
-    Private mv_frmPrint As frmPRINT
-
-    ''' <summary>
-    ''' Keeping one TextCellType in a field lets a single instance be reused. It is Nothing until
-    ''' created.
-    ''' </summary>
-    Private mv_cll_Base As FarPoint.Win.Spread.CellType.TextCellType
-
-    Private mv_n출력장표개수 As Integer
-    Private mv_new입력양식면번호 As String
+    Private vxm As Integer
 
     ''' <summary>
     ''' Decimal keeps these money totals exact, and the page count and page range fields below use
     ''' Decimal as well.
     ''' </summary>
-    Private mv_n새_총합계금액 As Decimal
-    Private mv_n새_총부가세 As Decimal
-    Private mv_n새_총공급가액 As Decimal
-    Private mv_n출력매수 As Decimal
-    Private mv_n출력시작장수 As Decimal
-    Private mv_n출력끝장수 As Decimal
-    Private mv_n양식 As Integer
-    Private mv_n출력라인 As Integer
+    Private vxo As Decimal
+    Private vxr As Decimal
+    Private vxs As Decimal
+    Private vxt As Decimal
+    Private vxv As Integer
 
     ''' <summary>
     ''' This is another untyped ArrayList, and it stays Nothing until created.
     ''' </summary>
-    Private mv_serial번호포함 As System.Collections.ArrayList
+    Private vxw As System.Collections.ArrayList
 
 #Region " Windows Form Designer generated code "
 

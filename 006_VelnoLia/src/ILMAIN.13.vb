@@ -14,7 +14,7 @@ Partial Public Class ILMAIN
     ''' freight fields, and locks the customer controls. It returns False when no row matches, or
     ''' when that mode finds no customer.
     ''' </summary>
-    Private Function F작업시작(ByVal DB As OleDbConnection) As Boolean
+    Private Function wpa(ByVal DB As OleDbConnection) As Boolean
 
         Dim A As Exception
 
@@ -72,7 +72,7 @@ Partial Public Class ILMAIN
     End Sub
 
     Private Sub dt날짜_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dt날짜.GotFocus
-        F거래처그리드취소()
+        wpl()
     End Sub
 
     Private Sub dt날짜_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dt날짜.KeyDown
@@ -90,10 +90,10 @@ Partial Public Class ILMAIN
     End Sub
 
     Private Sub dt날짜_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dt날짜.ValueChanged
-        If Form_Activated Then
+        If wlm Then
             ' mDate still holds the previous date here, because it is only reassigned after the
             ' checks below.
-            If wlk AndAlso F해당월변동(CTOD(mDate)) = False Then
+            If wlk AndAlso wnp(CTOD(mDate)) = False Then
                 SIGN("자료내용 점검요망" + ENT2 + "전표판에서 추후 검토 바랍니다.", 2, , True, False, True)
                 wlk = False
             End If
@@ -102,7 +102,7 @@ Partial Public Class ILMAIN
             DB.Open()
             ' Each of the three checks below resets the picker to x가상시계 and sets wlp. Assigning
             ' Value inside this handler raises ValueChanged again for the reset date.
-            If F자료존재(DB) Then
+            If woc(DB) Then
                 ' For example, with svDAY_OVER of 3 and x가상시계 on the 10th, a date on the 14th is
                 ' rejected.
                 If dt날짜.Value.Date > x가상시계.AddDays(svDAY_OVER) Or dt날짜.Value.Year < svSTARTYEAR Then
@@ -120,7 +120,7 @@ Partial Public Class ILMAIN
                         wlp = True
                     End If
                 End If
-                If F월확인(True) = False Then
+                If wnq(True) = False Then
                     dt날짜.Value = x가상시계
                     wlp = True
                 End If
@@ -128,11 +128,11 @@ Partial Public Class ILMAIN
                 mDate = DTOC(dt날짜.Value, False, 0)
                 F작업화면표시(True)
             Else
-                ' When F자료존재 fails, the picker goes back to the date held in mDate and the screen
+                ' When woc fails, the picker goes back to the date held in mDate and the screen
                 ' returns to input mode.
                 dt날짜.Value = CTOD(YEAR4(mDate))
                 wmx.F달력표시(dt날짜.Value, False, False)
-                F입력모드(True, True)
+                woh(True, True)
             End If
             DB.Close()
         End If
@@ -149,7 +149,7 @@ Partial Public Class ILMAIN
 
     Private Sub Fp달력_CellClick(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp달력.CellClick
 
-        F거래처그리드취소()
+        wpl()
         Dim ldX As Date
         Dim lnRow As Integer
         Dim lnCol As Integer
@@ -158,7 +158,7 @@ Partial Public Class ILMAIN
         lnCol = e.Column
 
         ldX = CTOD(wmx.a날짜(lnRow, lnCol))
-        If F해당월변동(ldX) = False Then
+        If wnp(ldX) = False Then
             ' A rejected month redraws the calendar at the picker's current date and leaves mDate
             ' unchanged.
             wmx.F달력표시(dt날짜.Value, True, False)   '초점 원상회복을 위해 달력을 이니시 한다
@@ -199,22 +199,22 @@ Partial Public Class ILMAIN
     End Sub
 
     Private Sub bt기타_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt기타.Click
-        F거래처그리드취소()
+        wpl()
         ct기타.Show(bt기타, New Point(15, 15))
     End Sub
 
     ''' <summary>
     ''' When wll is set, this reads the customer and four prices from the active customer row and
     ''' writes them back through f2 positions. The mapping is 원료단가 to 관리비, 거래처단가 to 거래처제조단가, 제조단가 to
-    ''' 원료단가 and 거래처제조단가 to 제조단가. F거래처그리드기본값 then runs on the row.
+    ''' 원료단가 and 거래처제조단가 to 제조단가. wpp then runs on the row.
     ''' </summary>
-    Private Sub F거래처그리드취소()
-        If Form_Activated = False Then Exit Sub
+    Private Sub wpl()
+        If wlm = False Then Exit Sub
 
         Dim _Row As Integer
         Dim _Col As Integer
 
-        _Row = F거래처자료행번호(fpS.ActiveRowIndex)
+        _Row = woe(fpS.ActiveRowIndex)
         _Col = fpS.ActiveColumnIndex
 
         If wll Then
@@ -242,7 +242,7 @@ Partial Public Class ILMAIN
             fpS.Cells(L2(_Row), f2.pos("거래처그리드-제조단가", True, True)).Text = GAC
 
 
-            F거래처그리드기본값(_Row, True)
+            wpp(_Row, True)
         End If
 
     End Sub
@@ -260,10 +260,10 @@ Partial Public Class ILMAIN
     Private Sub bt상호_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt상호.Click
         Dim 결과 As Object()
 
-        If Form_Activated = False Then Exit Sub
+        If wlm = False Then Exit Sub
 
         ' The grid row is restored before the customer changes.
-        F거래처그리드취소()
+        wpl()
 
         Cursor = Cursors.WaitCursor
 
@@ -302,8 +302,8 @@ Partial Public Class ILMAIN
                 Exit Sub
             End If
 
-            F링크색인(DB, "")
-            F재계산미수(DB, True)
+            wpo(DB, "")
+            wnj(DB, True)
 
             DB.Close()
 

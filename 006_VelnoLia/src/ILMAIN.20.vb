@@ -14,7 +14,7 @@ Partial Public Class ILMAIN
     ''' button is enabled. Ctrl+S returns at once, so the same press never reaches the Select Case
     ''' below.
     ''' </summary>
-    Private Sub wry(a As Object, b As KeyEventArgs)
+    Private Sub wry(a As Object, b As KeyEventArgs) Handles MyBase.KeyDown
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(10116) = False Then Exit Sub
         If b.Control = True Then
             If b.KeyCode = Keys.S Then

@@ -7,14 +7,14 @@ Partial Public Class ILMAIN
     ''' Runs when the form is closing: the window is set back to Normal first, and the close goes
     ''' ahead only if won() returns True.
     ''' </summary>
-    Private Sub wnd(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub wnd(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         WindowState = FormWindowState.Normal
         ' When won() reports False the close is cancelled, so the form stays open, and the cursor
         ' is reset to the arrow.
         If won() = False Then Cursor = Cursors.Arrow : e.Cancel = True
     End Sub
 
-    Private Sub wne(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub wne(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' wll stays False until setup ends, so wng exits at once and wni skips its re-switch block
         ' while the controls are being filled.
         wll = False : Timer1.Enabled = True

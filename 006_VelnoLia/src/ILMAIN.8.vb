@@ -13,7 +13,7 @@ Partial Public Class ILMAIN
     ''' Returns True when 접수일자 passes every check; a refusal returns False after showing one message
     ''' and leaves the picker unchanged.
     ''' </summary>
-    Private Function 접수확인(ByVal 접수일자 As Date) As Boolean
+    Private Function wnp(ByVal 접수일자 As Date) As Boolean
 
         ' When e6EgGHlmH(9848) is True, every date is refused before any permission or database
         ' work.
@@ -158,7 +158,7 @@ Partial Public Class ILMAIN
     ''' Checks the dt날짜 picker value with the same rules except the same-day count; msg decides
     ''' whether a refusal also resets the picker and calendar.
     ''' </summary>
-    Private Function 현재날짜미사용(Optional msg As Boolean = True) As Boolean
+    Private Function wnq(Optional msg As Boolean = True) As Boolean
 
         Dim cret As Boolean
         Dim ret As Boolean
@@ -185,7 +185,7 @@ Partial Public Class ILMAIN
         End If
 
         If ChkPass(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1852304), 28, "") = False Then
-            ' The same nested windows as in 접수확인 apply, measured from x가상시계; every refusal sets
+            ' The same nested windows as in wnp apply, measured from x가상시계; every refusal sets
             ' ret False and jumps to the shared exit.
             If (dt날짜.Value.Date <= x가상시계.AddDays(-1).Date) Then
                 SIGN(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1852312), 2, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1852350), True, False, True)

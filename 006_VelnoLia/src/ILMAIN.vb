@@ -116,17 +116,17 @@ Partial Public Class ILMAIN
     Private mC금액 As ArrayList
 
     '구성 요소 디자이너에 필요합니다.
-    Private wgl As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
 
     ' 폼 Dispose가 코드에 의해 덮어쓰여졌습니다.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         ' disposing is True only on an explicit Dispose call. On the finalizer path, managed
         ' objects such as the container must not be touched, so they are skipped.
         If disposing Then
-            ' wgl stays Nothing when no components were added to the container, so the check
+            ' components stays Nothing when no components were added to the container, so the check
             ' avoids a NullReferenceException.
-            If Not (wgl Is Nothing) Then
-                wgl.Dispose()
+            If Not (components Is Nothing) Then
+                components.Dispose()
             End If
         End If
         ' The base call runs whether disposing is True or False, so the Form still releases its

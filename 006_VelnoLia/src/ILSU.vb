@@ -258,7 +258,7 @@ Partial Public Class Tio전표찾기
         MISUCHECK("", A, Nothing)
         Call F일결산표시(ParamConn, A, False)
         ' The list is reset so the moved rows no longer show under their old dates.
-        Call 리스트초기화(False)
+        Call FFF검색(False)
 
         Cursor = Cursors.Arrow
         ' The title shows the target year and the last number assigned.

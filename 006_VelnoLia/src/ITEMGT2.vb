@@ -604,7 +604,7 @@ Public Class ITEMGT2
 
     End Sub
 
-    Private Sub ITEMGT2_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ITEMGT2_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' When no branch is selected the dialog closes immediately instead of showing an empty
         ' grid.
         If Not F지점재고전표가져오기() Then

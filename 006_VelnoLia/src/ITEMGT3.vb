@@ -688,7 +688,7 @@ Public Class ITEMGT3
     End Sub
 
 
-    Private Sub fp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub fp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyDown
 
         '단축키 설정
         Dim k = e.KeyCode

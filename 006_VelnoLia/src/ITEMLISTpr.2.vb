@@ -7,7 +7,7 @@ Partial Public Class ITEMLISTpr
     ''' <summary>
     ''' Lets the user choose a report type, a customer or supplier, branches and print options, then
     ''' prints on a background thread while a timer polls its progress. The print click locks the
-    ''' option controls through yjx(True), creates the frmPRINT held in yjn and starts thread yiq
+    ''' option controls through F버튼설정(True), creates the frmPRINT held in yjn and starts thread yiq
     ''' running ykd. Each Timer1 tick reads yir to move the progress bar and elapsed time; once yis
     ''' is True it unlocks the controls and shows yjn. The options travel as one 11-character
     ''' string, each checkbox as "I" or "N" plus a two-digit sort index at positions 8–9. It is read
@@ -20,7 +20,7 @@ Partial Public Class ITEMLISTpr
     ''' </summary>
     Dim yiq As System.Threading.Thread, yir As Integer, yis As Boolean
     ''' <summary>
-    ''' Start of the current print in seconds, stamped by yjx(True) and subtracted on each tick to
+    ''' Start of the current print in seconds, stamped by F버튼설정(True) and subtracted on each tick to
     ''' get elapsed time.
     ''' </summary>
     Dim yit As Integer
@@ -43,7 +43,7 @@ Partial Public Class ITEMLISTpr
 #Region " Windows Form Designer generated code "
 
 #End Region
-    Private Sub ITEMLISTpr_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ITEMLISTpr_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim msg As String = ""
         msg += util.StrIF(ck소계.Checked, "I", "N")
         msg += util.StrIF(ck재고없는품목출력.Checked, "I", "N")
@@ -64,7 +64,7 @@ Partial Public Class ITEMLISTpr
         ' Stops a print still running so the thread does not outlive the form.
         If Not yiq Is Nothing Then yiq.Abort()
     End Sub
-    Private Sub ITEMLISTpr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ITEMLISTpr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KeyPreview = True   '//ENTER KEY
         AddHandler Me.lst지점.ColumnClick, AddressOf Me.lstColumnClick
         '//***색깔처리
@@ -143,7 +143,7 @@ Partial Public Class ITEMLISTpr
         Dim GapSEC As Integer = nowSEC - yit
         If GapSEC > 0 Then lbTIME.Text = util.ToTIME(GapSEC, False)
         If yis Then
-            yjx(False)
+            F버튼설정(False)
             ' With output mode 0 the print window opens inside n메인폼 as an MDI child; otherwise it
             ' opens as a separate window.
             If cfg숫자("출력", "모드", "") = 0 Then yjn.MdiParent = n메인폼
@@ -161,7 +161,7 @@ Partial Public Class ITEMLISTpr
     ''' True locks the options and starts the timer for a print; False unlocks them and stops the
     ''' timer.
     ''' </summary>
-    Private Sub yjx(ByVal a As Boolean)
+    Private Sub F버튼설정(ByVal a As Boolean)
         If cfg모드백업중복실행 Then Exit Sub
         ' Clearing yis here keeps the next tick from showing the print window a second time.
         yis = False
@@ -253,7 +253,7 @@ Partial Public Class ITEMLISTpr
         Else
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             yiq.Abort()
-            yjx(False)
+            F버튼설정(False)
         End If
     End Sub
     Private Sub ykc(ByVal a As Object, ByVal b As EventArgs) Handles bt인쇄.Click
@@ -269,7 +269,7 @@ Partial Public Class ITEMLISTpr
         If ck소계만출력.Checked = True Then
             ck소계.Checked = True
         End If
-        yjx(True)
+        F버튼설정(True)
         '//새로운 폼생성(팝업창or내장형중: 선택사용)
         yjn = New frmPRINT()
         ' Registers the print window in al독립폼 together with an empty text.

@@ -12,7 +12,7 @@ Partial Public Class ITEMLISTpr
     ''' flagged in 삭제체크P are removed, totals are added by P합계표시, and yis is set only when the run
     ''' reaches its end with rows left.
     ''' </summary>
-    Private Sub 출력_재고보고서()
+    Private Sub ykd()
 
         ' These hold stock, book and available quantities divided by 소요량. They are assigned only
         ' for items whose 소요량 is positive and feed the 재고박스, 장부박스 and 가용박스 columns.

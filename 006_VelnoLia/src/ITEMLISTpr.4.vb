@@ -73,7 +73,7 @@ Partial Public Class ITEMLISTpr
     End Sub
 
     '-----------------------------------------------------------------------------------------------'
-    Private Sub FRM상품명_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FRM상품명_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Escape closes the form, and e.Handled stops the key from being processed further.
         Select Case e.KeyCode
             Case Keys.Escape
@@ -97,14 +97,14 @@ Partial Public Class ITEMLISTpr
         ' nothing is printed.
         If mi본지점 = -1 Then
             Me.Cursor = Cursors.Arrow
-            Me.FLAG출력상태(False)
+            F버튼설정(False)
             Exit Sub
         End If
 
         ' A failed stock check stops printing the same way as an invalid branch scope.
         If MainUt.JEGOCHECK(Nothing, Nothing) = False Then
             Me.Cursor = Cursors.Arrow
-            Me.FLAG출력상태(False)
+            F버튼설정(False)
             Exit Sub
         End If
 
@@ -114,7 +114,7 @@ Partial Public Class ITEMLISTpr
             Me.ck소계.Checked = True
         End If
 
-        Me.FLAG출력상태(True)
+        F버튼설정(True)
         mFrm = New frmPRINT
         ' The new frmPRINT is registered in config.al독립폼 together with an empty string.
         config.al독립폼.Add(New Object() {mFrm, ""})

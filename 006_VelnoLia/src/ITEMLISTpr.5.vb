@@ -8,7 +8,7 @@ Partial Public Class ITEMLISTpr
     ''' Produces a SQL fragment that begins with AND, so callers must append it after an existing
     ''' WHERE condition.
     ''' </summary>
-    Private Function ykm(ByVal gysr As Date) As String
+    Private Function F이동이력CASE_상품이력SQL(ByVal gysr As Date) As String
 
         Try
             ' The yyyy/MM/dd pattern mirrors SQL Server style 111, so the string comparisons below

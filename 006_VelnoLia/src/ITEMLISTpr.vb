@@ -38,39 +38,39 @@ Partial Public Class ITEMLISTpr
     Private xCancleJOB As Boolean
 
     Private xMAX수량 As Integer
-    Private xFIRST수량 As Integer
+    Private yiu As Integer
 
     ''' <summary>
     ''' The array is Nothing until it is allocated, so reading its Length or an element before that
     ''' throws NullReferenceException.
     ''' </summary>
-    Private xLSTbTAG() As Integer
+    Private yiv() As Integer
 
-    Private dtSTOCK As DataTable     'ACT: 재고량
-    Private dtBSERIES As DataTable
-    Private dtLSTMUL As DataTable
-    Private xPRSET As C본사재고
+    Private yiw As DataTable     'ACT: 재고량
+    Private yix As DataTable
+    Private yiy As DataTable
+    Private yiz As C본사재고
 
-    Private dtMASTER As DataTable
-    Private dtITEM As DataTable
-    Private xTOTALCNT As Integer
+    Private yja As DataTable
+    Private yjb As DataTable
+    Private yjc As Integer
 
     ''' <summary>
     ''' Declared as the untyped System.Array, its elements come back as Object and need a cast
     ''' before use as a specific type.
     ''' </summary>
-    Private arr출력지점 As Array
+    Private yjd As Array
     Private xAUTOComma As Boolean
 
-    Private xOPEN시간 As String
+    Private yjf As String
 
-    Private xStrDATE As String
+    Private yjg As String
 
     Private xMASTERCOUNT As Integer
 
-    Private xTime As String
+    Private yji As String
 
-    Private CON단가 As String
+    Private yjj As String
 
     Private xDRQWRY As String
 

@@ -13,7 +13,7 @@ Partial Public Class ITEMWON
     ''' </summary>
     Dim yyl As Integer
     ''' <summary>
-    ''' Checked on every timer tick. When True, the run is finished up and zcb is shown; zcm clears
+    ''' Checked on every timer tick. When True, the run is finished up and frm is shown; zcm clears
     ''' it first, so the form is shown once.
     ''' </summary>
     Dim yym As Boolean
@@ -35,12 +35,8 @@ Partial Public Class ITEMWON
     Dim zax As Integer
     Dim zaz As Integer
     Dim zba As Integer
-    ''' <summary>
-    ''' A new frmPRINT is created on each print click and shown by the timer once yym turns True.
-    ''' </summary>
-    Dim zcb As frmPRINT
-    Dim zcc As String
-    Dim zcd As String
+    Dim zcc As String = "ITEMWON조건" '출력조건 설정키
+    Dim zcd As String = "------"      '출력조건 기본값
     ''' <summary>
     ''' The six-character +/- option string as read at load. Closing compares against it so the
     ''' config is written only when a checkbox changed.
@@ -51,7 +47,7 @@ Partial Public Class ITEMWON
     ''' Writes one "+" or "-" per checkbox, in the same order that load reads positions 1 to 6.
     ''' Example: only ck단가 checked gives "+-----".
     ''' </summary>
-    Private Sub zcg(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub zcg(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim wClose As String = ""
 
         wClose &= StrIF(ck단가.Checked, "+", "-")
@@ -72,7 +68,7 @@ Partial Public Class ITEMWON
         End If
     End Sub
 
-    Private Sub zch(ByVal a As Object, ByVal b As System.EventArgs)
+    Private Sub zch(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
 
         Me.KeyPreview = True
@@ -192,7 +188,7 @@ Partial Public Class ITEMWON
 
         yyj = True
 
-        zdk(a, b) : zda(a, b)
+        ck옵션_CheckedChanged(a, b) : ck오늘_CheckedChanged(a, b)
     End Sub
     Public Sub F라이트제한()
         If MAINWORK = "RIGHT" Then
@@ -248,14 +244,14 @@ Partial Public Class ITEMWON
 
         If yym = True Then
             zcm(False)
-            ' A modal caller gets zcb as a dialog. Otherwise, when the 멀티자료창모드 setting is 0, zcb
+            ' A modal caller gets frm as a dialog. Otherwise, when the 멀티자료창모드 setting is 0, frm
             ' becomes an MDI child of n메인폼 before Show.
             If Me.is모달폼 Then
-                zcb.MinimizeBox = False
-                zcb.ShowDialog()
+                frm.MinimizeBox = False
+                frm.ShowDialog()
             Else
-                If cfg숫자("멀티자료창모드", "0", "") = 0 Then zcb.MdiParent = n메인폼
-                zcb.Show()
+                If cfg숫자("멀티자료창모드", "0", "") = 0 Then frm.MdiParent = n메인폼
+                frm.Show()
             End If
         End If
     End Sub
@@ -328,11 +324,11 @@ Partial Public Class ITEMWON
             End Select
         End If
 
-        ' zcm(True) starts the timer before the thread, and zcb is registered in al독립폼 before zco
+        ' zcm(True) starts the timer before the thread, and frm is registered in al독립폼 before F품목원장
         ' runs.
         zcm(True)
-        zcb = New frmPRINT()
-        al독립폼.Add(New Object() {zcb, ""})
-        yyk = New Threading.Thread(AddressOf zco) : yyk.Start()
+        frm = New frmPRINT()
+        al독립폼.Add(New Object() {frm, ""})
+        yyk = New Threading.Thread(AddressOf F품목원장) : yyk.Start()
     End Sub
 End Class

@@ -3,37 +3,18 @@ Imports System.Drawing.Font
 Imports System.Data.OleDb
 Partial Public Class ITEMWON
     Inherits System.Windows.Forms.Form
-    Dim gs루틴 As Integer
-    Dim gi_진행상태 As Boolean
     Dim gs정렬 As String
     ''' <summary>
     ''' Item codes that get a sheet. F품목원장 resets it to empty, then appends each checked code that
     ''' has rows or is forced by ck거래내역없어도인쇄.
     ''' </summary>
     Dim gi품목코드() As Integer
-    ''' <summary>
-    ''' Ledger type that picks the title and the hidden columns. Only 1 to 5 are handled; any other
-    ''' value ends F품목원장 before any sheet is built.
-    ''' </summary>
-    Dim gid1 As Integer
-    ''' <summary>
-    ''' The start and end dates are bound as the two positional query parameters and also printed
-    ''' through YEAR4 in the titles.
-    ''' </summary>
-    Dim gs시작일 As String
-    Dim gs종료일 As String
     Dim gs유효기간 As String
     ''' <summary>
     ''' Branch code from config.OUTARR. It is assigned only when a branch other than index 0 is
     ''' chosen, and it is tested again in the sheet loop.
     ''' </summary>
     Dim g지점 As Integer
-    ''' <summary>
-    ''' giStartRow to giEndRow is the index range passed to cYY. One query per index is run for
-    ''' every checked item.
-    ''' </summary>
-    Dim giStartRow As Integer ' 시작로우 인덱스
-    Dim giEndRow As Integer ' 마지막로우 인덱스
 
     ''' <summary>
     ''' Every Fill appends into this one table, so it holds the rows of all checked items and all
@@ -65,7 +46,9 @@ Partial Public Class ITEMWON
             ig = CInt(lv복수품목.Items.Item(ix).SubItems.Item(3).Text)
             ip = 0
 
-            For i = giStartRow To giEndRow
+            ' zaz to zba (the years DemoCheck gave) is the index range passed to cYY. One query per
+            ' index is run for every checked item.
+            For i = zaz To zba
                 strQuery = "select * from JAGO where INOUTGUBUN < 3 and JAGODATE >= ''" & cYY(i) & "''"
                 strQuery = "select JAGODATE " & strQuery
                 If cb지점.SelectedIndex = 0 Then
@@ -79,8 +62,8 @@ Partial Public Class ITEMWON
                 oDA = New OleDbDataAdapter(strQuery, oConn)
                 Try
                     oDA = New OleDbDataAdapter(strQuery, oConn)
-                    oDA.SelectCommand.Parameters.AddWithValue("@시작일", gs시작일)
-                    oDA.SelectCommand.Parameters.AddWithValue("@종료일", gs종료일)
+                    oDA.SelectCommand.Parameters.AddWithValue("@시작일", yyw)
+                    oDA.SelectCommand.Parameters.AddWithValue("@종료일", yyx)
                     ' Rows are appended for this item and index on top of earlier results.
                     oDA.Fill(DontChangeE)
                 Catch ex As Exception
@@ -88,7 +71,7 @@ Partial Public Class ITEMWON
                     ' reset, and the method leaves before any print form setup.
                     oConn.Close()
                     Me.Cursor = System.Windows.Forms.Cursors.Arrow
-                    OBA1TIMER(False)
+                    zcm(False)
                     MsgBox(ex.Message)
                     Exit Sub
                 End Try
@@ -109,7 +92,7 @@ Partial Public Class ITEMWON
         Dim progressbar As Integer = DontChangeE.Rows.Count
         If gi품목코드.Length = 0 Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            OBA1TIMER(False)
+            zcm(False)
             MsgBox("작업할 품목이 없습니다.", MsgBoxStyle.OkOnly) : Exit Sub
         End If
 
@@ -124,7 +107,7 @@ Partial Public Class ITEMWON
         ' A failed layout check stops the report with the cursor and timer reset.
         If CHK_FORM(iCol, f4arr.GetUpperBound(0), strT, "") = False Then   '2007.04.01
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            OBA1TIMER(False)
+            zcm(False)
             Exit Sub
         End If
 
@@ -202,7 +185,8 @@ Partial Public Class ITEMWON
 
         ' Each ledger type hides its own set of columns by name through frm.pos on the base sheet
         ' fpS.
-        Select Case gid1
+        ' yyv, the layout number (1 to 5), picks the title and the hidden columns.
+        Select Case yyv
             Case 1 : frm.Text = "품목별거래기본원장"
                 frm.fpS.Columns.Item(frm.pos("거래처코드", True)).Visible = False     '거래처코드
                 frm.fpS.Columns.Item(frm.pos("메모1", True)).Visible = False
@@ -246,12 +230,12 @@ Partial Public Class ITEMWON
         If cfgRead("품목별거래원장TITLE", "", "") <> "" Then frm.Text = TRIM(cfgRead("품목별거래원장TITLE", "", ""))
         frm.Title = frm.Text
 
-        PBar1.Maximum = progressbar : gs루틴 = 0
+        PBar1.Maximum = progressbar : yyl = 0
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
 
         ' The header text is changed on fpS before the loop clones fpS for the later items.
-        If gid1 = 2 Or gid1 = 4 Then
+        If yyv = 2 Or yyv = 4 Then
             '메인 fp값 변경
             frm.fpS.ColumnHeader.Cells(0, frm.pos("분류지출", True)).Text = "출고처"
         End If
@@ -280,7 +264,7 @@ Partial Public Class ITEMWON
             ' The form subtitle comes from the first item only. Every sheet, the first included,
             ' gets its own title entry in a복수쉬트Title.
             If iG = 0 Then '타이틀설정
-                frm.SubTitle = New String() {ss & " " & st & "  " & gi품목코드(iG) & " ", YEAR4(gs시작일) & " - " & YEAR4(gs종료일), gs유효기간} '조건 출력
+                frm.SubTitle = New String() {ss & " " & st & "  " & gi품목코드(iG) & " ", YEAR4(yyw) & " - " & YEAR4(yyx), gs유효기간} '조건 출력
             End If
             Dim ospread As FarPoint.Win.Spread.SheetView = frm.fp.Sheets(iG)
             ' The amount column is hidden when ck금액표시 is unchecked. The site column is hidden
@@ -289,14 +273,14 @@ Partial Public Class ITEMWON
             If VIP유료(False) = False OrElse ck현장인쇄.Checked = False Then frm.fpS.Columns.Item(frm.pos(SaName("현장"), True)).Visible = False
             ' The sheet name is the ss text, plus st when st is not blank, passed through STRT
             ' with "\" and an empty string.
-            ospread.SheetName = STRT(ss & StrIF(st.Trim.Length > 0, " " & st, ""), "\", "")
+            ospread.SheetName = util.STRT(ss & StrIF(st.Trim.Length > 0, " " & st, ""), "\", "")
 
             ' Entries are added in sheet order, so entry iG belongs to sheet iG.
-            frm.a복수쉬트Title.Add(New String() {"거래원장", ss & " " & st & "  " & gi품목코드(iG) & " ", YEAR4(gs시작일) & " - " & YEAR4(gs종료일), gs유효기간})
+            frm.a복수쉬트Title.Add(New String() {"거래원장", ss & " " & st & "  " & gi품목코드(iG) & " ", YEAR4(yyw) & " - " & YEAR4(yyx), gs유효기간})
 
             ospread = Nothing
-            ' F품목원장2 fills sheet iG with the rows for its item code.
-            Call F품목원장2(frm.fp.Sheets(iG), gi품목코드(iG))
+            ' FillLedgerSheet fills sheet iG with the rows for its item code.
+            Call FillLedgerSheet(frm.fp.Sheets(iG), gi품목코드(iG))
         Next
         ' iCol is reused here to collect the indexes of every hidden column of fpS into
         ' ColVisualFalse.
@@ -305,6 +289,6 @@ Partial Public Class ITEMWON
         Next
         ' The flag is set only when the method reaches its end. Every early exit leaves it
         ' unchanged.
-        gi_진행상태 = True
+        yym = True
     End Sub
 End Class

@@ -105,9 +105,9 @@ Partial Public Class ITEMWON
                 '에누리,가산세 때문에 아래 코드 만듬. (누적에누리와 합계가 틀어지는 것 수정함...)
                 '==================================================================================
 
-                If curBJ = 99 Or curBJ = 98 And Not (curBX3 <> 0 AndAlso myBX = curBX3) Then
+                If curBJ = 99 Or curBJ = 98 And Not (curBX3 <> 0 AndAlso g지점 = curBX3) Then
                     ' In the test above, And binds tighter than Or. A kind-99 row therefore always
-                    ' enters here, and the myBX exclusion applies only to kind 98. An excluded
+                    ' enters here, and the g지점 exclusion applies only to kind 98. An excluded
                     ' kind-98 row matches none of the later branches, so it moves no balance or
                     ' total but still gets its text in the 99/98 display block further down.
                     kindTotal(7) = kindTotal(7) + curDS
@@ -323,10 +323,10 @@ Partial Public Class ITEMWON
                     End If
                 ElseIf curBJ = 20 Then
                     ' Kind 20 always adds curDS to kindTotal(6) and curAMT to sumAmt. balQty2 and
-                    ' balAmt move only when curBX3 equals myBX.
+                    ' balAmt move only when curBX3 equals g지점.
                     kindTotal(6) = kindTotal(6) + curDS
                     d7단가 = curPANA + curPANB
-                    If myBX = curBX3 Then
+                    If g지점 = curBX3 Then
                         balQty2 = balQty2 + curDS
                         balAmt = balAmt + curAMT
                     End If
@@ -335,36 +335,36 @@ Partial Public Class ITEMWON
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2105950), True)).Text = util.TRA(curAMT, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2105958), -1, -1)
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2105964), True)).Text = util.TRA(balAmt, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2105976), -1, -1)
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2105982), True)).Text = util.TRG(d7단가, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2105990), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106020))
-                    ' The quantity cell is filled when curBX3 matches myBX or when myBX is 0. So
-                    ' with myBX 0 and a nonzero curBX3, the quantity shows while balQty2 stays
+                    ' The quantity cell is filled when curBX3 matches g지점 or when g지점 is 0. So
+                    ' with g지점 0 and a nonzero curBX3, the quantity shows while balQty2 stays
                     ' unchanged.
-                    If myBX = curBX3 Or myBX = 0 Then sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106026), True)).Text = util.TRA(curDS, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106034), -1, -1)
+                    If g지점 = curBX3 Or g지점 = 0 Then sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106026), True)).Text = util.TRA(curDS, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106034), -1, -1)
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106040), True)).Text = util.TRA(balQty2, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106048), -1, -1)
                     If config.cfgFWORK <> 31 Then
                         sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106054), True)).Text = util.TRA(balQty3, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106064), -1, -1)
                     End If
                 ElseIf curBJ = 26 Then
                     ' Kind 26 takes quantity off balQty2 and amount off balAmt when curBX2 matches
-                    ' myBX, and puts quantity back when curBX3 matches. If both match, balQty2
+                    ' g지점, and puts quantity back when curBX3 matches. If both match, balQty2
                     ' nets to zero but balAmt still falls by curAMT.
                     d7단가 = curPANA - curPANB
-                    If myBX = curBX2 Then
+                    If g지점 = curBX2 Then
                         balQty2 = balQty2 - curDS
                         balAmt = balAmt - curAMT
                     End If
                     sumAmt = sumAmt + curAMT
-                    If myBX = curBX3 Then balQty2 = balQty2 + curDS
+                    If g지점 = curBX3 Then balQty2 = balQty2 + curDS
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106070), True)).Text = util.TRA(balQty1, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106078), -1, -1)
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106084), True)).Text = util.TRA(curAMT, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106092), -1, -1)
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106098), True)).Text = util.TRA(balAmt, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106110), -1, -1)
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106116), True)).Text = util.TRG(d7단가, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106124), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106154))
-                    ' With myBX 0 both sides are counted. curDS 3, for example, adds 3 to
+                    ' With g지점 0 both sides are counted. curDS 3, for example, adds 3 to
                     ' kindTotal(4) here and 3 to kindTotal(3) below.
-                    If myBX = curBX2 Or myBX = 0 Then
+                    If g지점 = curBX2 Or g지점 = 0 Then
                         kindTotal(4) = kindTotal(4) + curDS
                         sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106160), True)).Text = util.TRA(curDS, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106168), -1, -1)
                     End If
-                    If myBX = curBX3 Or myBX = 0 Then
+                    If g지점 = curBX3 Or g지점 = 0 Then
                         kindTotal(3) = kindTotal(3) + curDS
                         sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106174), True)).Text = util.TRA(curDS, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106182), -1, -1)
                     End If
@@ -431,8 +431,8 @@ Partial Public Class ITEMWON
                     If config.cfgFWORK <> 31 Then
                         sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106604), True)).Text = util.TRA(balQty3, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106614), -1, -1)
                     End If
-                ElseIf curBJ = 24 And listKind = 5 Then
-                    ' Kind 24 is handled only when listKind is 5. It touches balQty3 and
+                ElseIf curBJ = 24 And yyv = 5 Then
+                    ' Kind 24 is handled only when yyv is 5. It touches balQty3 and
                     ' kindTotal(9), never balAmt or sumAmt. Its sign flips with config.cfgFWORK:
                     ' subtracted when it is 31, added otherwise.
                     kindTotal(9) = kindTotal(9) + curDS
@@ -447,9 +447,9 @@ Partial Public Class ITEMWON
                     If config.cfgFWORK <> 31 Then
                         sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106694), True)).Text = util.TRA(balQty3, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106704), -1, -1)
                     End If
-                ElseIf curBJ = 25 And listKind = 5 Then
-                    ' Kind 25 is also handled only when listKind is 5. It always subtracts from
-                    ' balQty3 and counts in kindTotal(10). With any other listKind, kinds 24 and
+                ElseIf curBJ = 25 And yyv = 5 Then
+                    ' Kind 25 is also handled only when yyv is 5. It always subtracts from
+                    ' balQty3 and counts in kindTotal(10). With any other yyv, kinds 24 and
                     ' 25 match no branch.
                     kindTotal(10) = kindTotal(10) + curDS
                     balQty3 = balQty3 - curDS
@@ -630,9 +630,9 @@ Partial Public Class ITEMWON
             End If
             '  ----------------------------------------------------------------------------'
             합계비고 = ""
-            ' listKind picks one fixed trailing note: cases 2, 3 and 4 each use a different
+            ' yyv picks one fixed trailing note: cases 2, 3 and 4 each use a different
             ' looked-up text, while 1, 5 and any other value leave it empty.
-            Select Case listKind
+            Select Case yyv
                 Case 1
                 Case 2
                     합계비고 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2107832)
@@ -643,7 +643,7 @@ Partial Public Class ITEMWON
                 Case 5
             End Select
             ' The note row, spanning all columns, is added only when a note was chosen, so
-            ' listKind 1 or 5 ends the grid at the rows above.
+            ' yyv 1 or 5 ends the grid at the rows above.
             If 합계비고 <> "" Then
                 sheet.RowCount = sheet.RowCount + 1
                 nROW = sheet.RowCount - 1

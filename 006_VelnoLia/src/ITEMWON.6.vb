@@ -107,7 +107,7 @@ Partial Public Class ITEMWON
 
     End Sub
 
-    Private Sub ITEMWON_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ITEMWON_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         ' Escape closes the form; other keys are ignored.
         Select Case e.KeyCode
             Case Keys.Escape
@@ -129,7 +129,7 @@ Partial Public Class ITEMWON
     End Sub
 
 
-    Private Sub 모달창_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 모달창_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
         x모달창카운트 = x모달창카운트 - 1
     End Sub
 

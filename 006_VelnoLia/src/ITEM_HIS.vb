@@ -23,6 +23,11 @@ Public Class ITEM_HIS
     Dim miACTIVE As Integer
     Dim miSELECT As Integer
 
+    Public Sub New(ByVal ai품목코드 As Integer)
+        InitializeComponent()
+        miACTIVE = ai품목코드
+    End Sub
+
 
     ''' <summary>
     ''' Set at the very end of Form_Load; until then the per-document totals menu handler returns

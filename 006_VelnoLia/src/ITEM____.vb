@@ -11,7 +11,7 @@ Public Class ITEM_로트
     Private lotCount As Integer
 
     Private findIndex As Integer
-    Public Sub New(ByVal 폼 As Form, ByVal is본사전용 As Boolean)
+    Public Sub New(ByVal 폼 As Form, Optional ByVal is본사전용 As Boolean = False)
         폼.Cursor = Cursors.WaitCursor
         Call lot_view(is본사전용)
         폼.Cursor = Cursors.Arrow

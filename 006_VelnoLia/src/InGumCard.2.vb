@@ -4,19 +4,19 @@ Partial Public Class InGumCard
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Load sets mRet to Cancel before anything else, so the form closes with Cancel unless mRet is
+    ''' Load sets p대화결과 to Cancel before anything else, so the form closes with Cancel unless p대화결과 is
     ''' changed after loading.
     ''' </summary>
-    Private Sub InGumCard_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
-        Me.DialogResult = mRet
+    Private Sub InGumCard_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        Me.DialogResult = p대화결과
     End Sub
 
-    Private Sub InGumCard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InGumCard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If 현재화면_시험모드실행() Then Exit Sub
 
 
-        mRet = Windows.Forms.DialogResult.Cancel
+        p대화결과 = Windows.Forms.DialogResult.Cancel
 
         Call 카드단말기Dll다운로드() '카드단말기와 연결이 되었을 경우 Dll파일을 다운로드한다.
 

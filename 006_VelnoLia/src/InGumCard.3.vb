@@ -189,7 +189,7 @@ Partial Public Class InGumCard
         C단말기 = New C카드단말기
         C단말기.mDate = mDate
         C단말기.mJunNo = mJunNo
-        C단말기.p판매처 = g판매처
+        C단말기.p판매처 = mCustNo
         C단말기.p판매처Name = tb거래처.Text
         C단말기.InWorkKind = InWorkKind
         C단말기.f전표 = f전표
@@ -324,7 +324,7 @@ Partial Public Class InGumCard
         cmd.Parameters("결제위치").Value = drVAL(cb할부개월수.Text, True)
 
         cmd.Parameters("보험담당부서").Value = 0
-        cmd.Parameters("보험담당직원_팀").Value = g판매처
+        cmd.Parameters("보험담당직원_팀").Value = mCustNo
         cmd.Parameters("보험담당직원_직원").Value = tb거래처.Text
         cmd.Parameters("거래처업체주소").Value = tb사업번호.Text
 

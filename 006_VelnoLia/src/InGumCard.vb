@@ -91,12 +91,19 @@ Partial Public Class InGumCard
     Public 승인취소_성공_전표삭제요청 As Boolean
 
     ''' <summary>
-    ''' These private fields are visible only inside this class. r취소 starts as DialogResult.None,
+    ''' These private fields are visible only inside this class. p대화결과 starts as DialogResult.None,
     ''' whose underlying value is 0.
     ''' </summary>
-    Dim name취소 As String = ""
-    Dim r취소 As DialogResult
-    Dim WorkNo As Integer
+    Dim p승인여부 As String = ""
+    Dim p대화결과 As DialogResult
+    Dim mCustNo As Integer
+    ''' <summary>
+    ''' Setting keys of the print options, the ones the save code writes.
+    ''' </summary>
+    Private Const CARDPRINT As String = "pc_print_on"
+    Private Const ITEMEXCEPT As String = "pc_ck품목외발행"
+    Private Const ITEMCODE As String = "pc_품목관리코드인쇄"
+    Private Const 면세전용 As String = "면세전용"
 
     ''' <summary>
     ''' InitializeComponent must run before any code touches a control field, because until it

@@ -10,7 +10,7 @@ Partial Module Initial
 
     ''' <summary>
     ''' Fills the shared menu, sub-menu, tooltip and access-key caption arrays with English and
-    ''' Korean labels, but only when DbDrNet.bLanguage is True; otherwise every array keeps whatever
+    ''' Korean labels, but only when config.x언어 is "영어"; otherwise every array keeps whatever
     ''' it held before the call. config.MAINWORK picks, per menu, either a short list paired with a
     ''' numbering array (MEMMENU2, JAJEMENU2, WONMENU2, EMMENU2, UTILMENU2) or a longer unnumbered
     ''' list. It also chooses the ILUTIL combo list and the shorter IT마켓 variants of several
@@ -18,7 +18,7 @@ Partial Module Initial
     ''' config.cfgFWORK for KARR, so config and those settings must be ready before this runs.
     ''' </summary>
     Public Sub PUBARRAY영어()
-        If DbDrNet.bLanguage Then
+        If "영어" = config.x언어 Then
             config.MainMenuTop언어팩 = New String() {"File", "Part Info", "Client Info", "HW&SW", "Estimate", "Request", "Order", "U-TILS"}
             ' The icon keys reuse the work-area names that MAINWORK is compared with below, padded
             ' with empty strings to 18 slots; the tooltip array on the next line is also 18 long,
@@ -90,13 +90,13 @@ Partial Module Initial
                 ILUTIL.aComKind제품별콤보 = New String() {"전국부품", "거래선 단가조회하기", "부품단가변경하기", "단가변경내역", "일괄단가변경", "부품단가인쇄", "거래선단가인쇄", "추가하기", "수정", "삭제하기", "엑셀시트", "부품정보", "도로명 찾기", "급여명세표", "제조사직거래", "대판매거점", "", "", "", "", "", "", ""}
             End If
 
-            ' The longer list takes its fifth label from 부가세메뉴명 as it stands at this moment, so
+            ' The longer list takes its fifth label from xey (the VAT menu name) as it stands at this moment, so
             ' that value must be set before this routine runs.
             If config.MAINWORK = "IT마켓" Then
                 SUB전표입력 = New String() {"전표입력"}
             Else
                 SUB전표입력 = New String() {"일반전표입력", "계약전표입력", "전표수정하기", "월계표/분개장",
-                                        부가세메뉴명}
+                                        xey}
             End If
 
             SUB세금계산서 = New String() {"재고조사서 작성", "입고내역서 작성", "재고조사내역서 출력", "입고내역서 출력", "판매현황 출력"}

@@ -1,3 +1,4 @@
+Imports VelnoLia.KeyLock
 Imports VelnoLia.util
 Partial Module Initial
 

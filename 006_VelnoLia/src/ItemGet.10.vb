@@ -11,7 +11,7 @@ Partial Public Class ItemGet
     ''' Fills xsx only by appending literal pairs. It reads no input and has no branches, so every
     ''' call yields the same list in the same order.
     ''' </summary>
-    Private Sub ini_chi()
+    Private Sub xuu()
 
         ' A new ArrayList replaces any earlier one, so calling this twice leaves one copy of the
         ' table rather than doubling it.

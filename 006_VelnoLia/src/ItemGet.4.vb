@@ -149,11 +149,11 @@ Partial Public Class ItemGet
         Return ix
     End Function
 
-    Private Sub ItemGet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub ItemGet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If xro = "단가바코드" AndAlso Me.DialogResult = System.Windows.Forms.DialogResult.Cancel Then 품목삭제()
     End Sub
 
-    Private Sub ItemGet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ItemGet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' FormClosing runs before FormClosed; answering No cancels the close, so FormClosed does
         ' not run.
         If xrm AndAlso Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then

@@ -8,7 +8,7 @@ Partial Public Class ItemGet
     ''' first, then the category list and the product row read over xrt, then the field fills, and
     ''' last the TextChanged wiring, so none of the programmatic fills reach xtn.
     ''' </summary>
-    Private Sub xtm(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub xtm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         ' The counter goes up on every load, and nothing in this handler lowers it.
         config.x모달창카운트 = config.x모달창카운트 + 1
@@ -75,7 +75,7 @@ Partial Public Class ItemGet
         End If
 
         '
-        xue()
+        초기색칠제조처리()
 
         ' bt지점처리 stays enabled only when svFJIJOM is 1 and OUTARR2 has at least one entry.
         If Not config.svFJIJOM = 1 Then
@@ -426,7 +426,7 @@ Partial Public Class ItemGet
             ' cleared.
             If xtd > 0 Then
 
-                Me.tb매입처.Text = DBUtil.GuraeRead(, xtd, False, False)
+                Me.tb매입처.Text = DBUtil.GuraeRead("거래처명", xtd, False, False)
                 xtf = F
             End If
             xvk(ss分類)

@@ -45,7 +45,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
     ''' name, and calling its delete click handler directly without showing the form. The form is
     ''' disposed afterwards.
     ''' </summary>
-    Private Sub xtq()
+    Private Sub 품목삭제()
         Dim frm신규자료에서수정 As New WS_ITEM
         frm신규자료에서수정.p추가취소 = True : frm신규자료에서수정.p외부호출작업 = True
         frm신규자료에서수정.Now품목코드 = xrq

@@ -78,10 +78,10 @@ Partial Public Class ItemGet
 #Region " Windows shop Code "
 
     ''' <summary>
-    ''' The signature matches EventHandler, so this can be attached to an event. Each call lowers
-    ''' the shared modal-window counter in config by exactly one.
+    ''' Runs when the form has closed and lowers the shared modal-window counter in config by exactly
+    ''' one, undoing the count Load (xtm) added.
     ''' </summary>
-    Private Sub xus(sender As Object, e As System.EventArgs)
+    Private Sub xus(sender As Object, e As System.EventArgs) Handles Me.FormClosed
         config.x모달창카운트 -= 1
     End Sub
 

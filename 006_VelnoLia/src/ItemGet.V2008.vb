@@ -70,15 +70,15 @@ Partial Public Class ItemGet
     End Sub
 
     Private Sub cb쇠고기_돼지_주류_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb쇠고기_돼지_주류.SelectedIndexChanged
-        ' Indexes 1 to 5 pick a specific list. 0, -1 and any other index fall to c부위_냉장가공육.
+        ' Indexes 1 to 5 pick a specific list. 0, -1 and any other index fall to xut.
         If Not xrn Then Exit Sub
         Select Case cb쇠고기_돼지_주류.SelectedIndex
-            Case 1 : c부위_제주흑돼지() '식육            '
-            Case 2 : c부위_하이호주산돼지() '식육          '
-            Case 3 : c부위_국산돼지고기() '식육            '
-            Case 4 : c부위_한돈() '식육              '
-            Case 5 : c부위_기타돼지고기() '식육            '
-            Case Else : c부위_냉장가공육()
+            Case 1 : xuy() '식육            '
+            Case 2 : xuu() '식육          '
+            Case 3 : xux() '식육            '
+            Case 4 : xuv() '식육              '
+            Case 5 : xuw() '식육            '
+            Case Else : xut()
         End Select
         '부위코드-------------------------------------------------
         cb부위코드.Items.Clear()
@@ -115,7 +115,7 @@ Partial Public Class ItemGet
         If id_ > -1 Then cb대분류.SelectedIndex = id_ : tb품명.Focus()
     End Sub
 
-    Private Sub 마진율표시()
+    Private Sub TBDC율입력()
         Dim xxx As Integer
         ' The cost is read once; each output box in xti is then compared with it.
         Dim 입고가 As Decimal = CDec(drVAL(tb입고가.Text, True))

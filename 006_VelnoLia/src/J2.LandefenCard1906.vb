@@ -30,7 +30,7 @@ Partial Public Class J_LandefenCard1906
     ''' Runs two gates in turn. The first closes the form when config.cfgFWORK_알디스 is zero. The
     ''' second closes the form when both rights checks fail.
     ''' </summary>
-    Private Sub Is라이센스(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Is라이센스(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If config.cfgFWORK_알디스 = 0 Then
             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2140684))
             Me.Close()
@@ -46,7 +46,7 @@ Partial Public Class J_LandefenCard1906
     ''' <summary>
     ''' Writes up to four settings on closing, each only when its value has changed.
     ''' </summary>
-    Private Sub form_close(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub form_close(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' When this call returns True, the handler leaves at once and no setting is written.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(11716) Then Exit Sub
         Me.WindowState = FormWindowState.Normal

@@ -23,7 +23,7 @@ Partial Public Class JEGODAY
             ' ablj is only incremented here, never reset, so it keeps counting across calls.
             ablj += 1
 
-            Call abua(row) : Call abtz(row)
+            Call subg_피변수값읽(row) : Call subg_월단위읽(row)
             '-- 관리코드출력 체크시
             If ck관리코드출력.Checked = True Then
                 abok.fpS.Cells(row, abok.pos("품목관리코드", True)).Text = abok.fpS.Cells(row, abok.pos("관리코드", True)).Text

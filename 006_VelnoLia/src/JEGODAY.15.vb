@@ -11,7 +11,7 @@ Partial Public Class JEGODAY
     ''' connection and, when valuation is on, prepares a CSUNIB over the period ablo to ablp. It
     ''' counts the rows, runs the sql품목수불 query and filters each row. abuh fills the per-row fields
     ''' that are then written to abok's grid. Finally it trims the grid and shows totals. Every
-    ''' early exit restores the cursor and calls abtq(False), and ablk stays unset.
+    ''' early exit restores the cursor and calls 작업모드설정(False), and ablk stays unset.
     ''' </summary>
     Private Sub abvm()
         Dim nSQL As String
@@ -60,7 +60,7 @@ Partial Public Class JEGODAY
                     ' sized. On failure the method returns before any connection is opened.
                     If Not FreeFormUtil.CHK_FORM(i필드, aboj.GetUpperBound(0), fldcfg, "") Then
                         Cursor = Cursors.Arrow
-                        abtq(False)
+                        작업모드설정(False)
                         Exit Sub
                     End If
                     ReDim .spFIELD(i필드 - 1, 4)
@@ -126,7 +126,7 @@ Partial Public Class JEGODAY
                 If aboh.is오류발생 Then
                     Cursor = Cursors.Arrow
                     cn.Close()
-                    abtq(False)
+                    작업모드설정(False)
                     Exit Sub
                 End If
             End If
@@ -151,7 +151,7 @@ Partial Public Class JEGODAY
                 Cursor = Cursors.Arrow
                 MsgBox(CStr(11134 + 3308))
                 cn.Close()
-                abtq(False)
+                작업모드설정(False)
                 Exit Sub
             End If
 
@@ -174,7 +174,7 @@ Partial Public Class JEGODAY
                 Cursor = Cursors.Arrow
                 MsgBox(CStr(17378 + 954))
                 cn.Close()
-                abtq(False)
+                작업모드설정(False)
                 Exit Sub
             End Try
 
@@ -373,7 +373,7 @@ YOUNGSIL2:
                 Cursor = Cursors.Arrow
                 MsgBox(CStr((24084 - 415)))
                 cn.Close()
-                abtq(False)
+                작업모드설정(False)
                 Exit Sub
             End If
 

@@ -52,7 +52,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
     ''' That makes 21 characters, so ck소계 sits at position 11. The append order must stay in step
     ''' with the positions read in Load.
     ''' </summary>
-    Private Sub JEGODAY_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub JEGODAY_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim st As String = ""
         st = st + STRZERO(cb양식.SelectedIndex, 2)
         st += StrIF(ck전체출력.Checked, "O", "N")
@@ -79,7 +79,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         If Not abli Is Nothing Then abli.Abort()
     End Sub
 
-    Private Sub JEGODAY_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub JEGODAY_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         btSQL고속인쇄.Visible = True
         AddHandler lst지점.ColumnClick, AddressOf Me.lstColumnClick

@@ -59,7 +59,7 @@ Partial Public Class JEGODAY
                     ' done.
                     If CHK_FORM(fc, aboj.GetUpperBound(0), tmp, "") = 0 Then
                         Me.Cursor = Cursors.Arrow
-                        abtq(0)
+                        작업모드설정(0)
                         Exit Sub
                     End If
 
@@ -236,7 +236,7 @@ Partial Public Class JEGODAY
 
             Case 8 '품목별수불부(전사) 
                 ' Layout 8 is refused with a SIGN message, and abok is disposed. Unlike the other
-                ' early exits, this path does not call abtq(0).
+                ' early exits, this path does not call 작업모드설정(0).
                 Me.Cursor = Cursors.Arrow
                 SIGN("데이타양식 기능 사용 금지", 2, "", True, False, True)
                 abok.Dispose()
@@ -366,11 +366,11 @@ Partial Public Class JEGODAY
                 End With
 
             Case Else
-                ' An undefined layout disposes abok, calls abtq(0) and shows a message before any
+                ' An undefined layout disposes abok, calls 작업모드설정(0) and shows a message before any
                 ' connection is opened.
                 Me.Cursor = Cursors.Arrow
                 abok.Dispose()
-                abtq(0)
+                작업모드설정(0)
                 MsgBox("양식이 정의되지않았습니다 ")
                 Exit Sub
         End Select
@@ -394,17 +394,17 @@ Partial Public Class JEGODAY
             If aboh.is오류발생 Then
                 Me.Cursor = Cursors.Arrow
                 conOLE.Close()
-                abtq(0)
+                작업모드설정(0)
                 Exit Sub
             End If
         End If
 
         lb안내.Text = "전기이월"
-        ' abub returning 0 ends the run in the same way as a failed valuation.
-        If abub(conOLE, abok) = 0 Then
+        ' subf_자료로드 returning 0 ends the run in the same way as a failed valuation.
+        If subf_자료로드(conOLE, abok) = 0 Then
             Me.Cursor = Cursors.Arrow
             conOLE.Close()
-            abtq(0)
+            작업모드설정(0)
             Exit Sub
         End If
 
@@ -416,13 +416,13 @@ Partial Public Class JEGODAY
         PBar1.Maximum = ablz.Rows.Count() * 3 + ably.Rows.Count()
         ablj = 0
         lb안내.Text = "일반거래"
-        If abud(conOLE, abok) = 0 Then
+        If JEGO_OUT_PRINT(conOLE, abok) = 0 Then
             Me.Cursor = Cursors.Arrow
             conOLE.Close()
-            abtq(0)
+            작업모드설정(0)
             Exit Sub
         End If
-        ' Worked example: with 100 rows in ablz and 20 in ably, the first estimate is 320. If abud
+        ' Worked example: with 100 rows in ablz and 20 in ably, the first estimate is 320. If JEGO_OUT_PRINT
         ' leaves 50 grid rows, the maximum becomes 100 + 20 + 100 = 220.
         CNT = ablz.Rows.Count()
         PBar1.Maximum = CNT + ably.Rows.Count() + abok.fpS.RowCount * 2
@@ -468,9 +468,9 @@ Partial Public Class JEGODAY
         ' path leave it closed.
         conOLE.Close()
 
-        ' A grid with no rows after every step ends with abtq(0), a message and disposal of abok.
+        ' A grid with no rows after every step ends with 작업모드설정(0), a message and disposal of abok.
         If abok.fpS.RowCount = 0 Then
-            abtq(0)
+            작업모드설정(0)
 
             Me.Cursor = Cursors.Arrow
             SIGN("해당거래가 존재하지않습니다", 2, "", True, False, True)

@@ -222,7 +222,7 @@ Partial Public Class JEGODAY
         Try
             da.Fill(ablv)
         Catch ex As Exception
-            abtq(False)
+            작업모드설정(False)
             MsgBox(ex.Message)
             결과 = False
             Return 결과
@@ -289,7 +289,7 @@ Partial Public Class JEGODAY
             Try
                 da.Fill(ably)
             Catch ex As Exception
-                abtq(False)
+                작업모드설정(False)
                 MsgBox(ex.Message)
                 결과 = False
                 Return 결과

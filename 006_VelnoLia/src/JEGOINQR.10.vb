@@ -23,7 +23,7 @@ Partial Public Class JEGOINQR
     Dim Reg환경폰트 As String
     ''' <summary>
     ''' Holds the ten recent-search menu items in order; index 0 is the newest entry, and both
-    ''' ct최근검색처_Click and F검색기록 index it from 0 to 9.
+    ''' ct최근검색처_Click and F해당검색어_최근검색어에추가 index it from 0 to 9.
     ''' </summary>
     Dim 최근검색 As ArrayList
 
@@ -187,7 +187,7 @@ Partial Public Class JEGOINQR
     ''' <summary>
     ''' Pushes a search onto the front of the ten-entry history and saves it to config.
     ''' </summary>
-    Private Sub F검색기록(ByVal 품목코드 As Integer, ByVal 품명 As String)
+    Private Sub F해당검색어_최근검색어에추가(ByVal 품목코드 As Integer, ByVal 품명 As String)
 
         Dim 기록내용 As String
         Dim 스킵 As String

@@ -47,12 +47,12 @@ Partial Public Class JEGOINQR
 
     ''' <summary> Form
     ''' </summary> 
-    Private Sub SubJEGOINQR_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub SubJEGOINQR_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Runs after the form has closed and hands the spread control to releaseObject.
         releaseObject(FpItem)
     End Sub
 
-    Private Sub SubJEGOINQR_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub SubJEGOINQR_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The window is returned to normal state first, so the size and position saved below are
         ' the normal bounds and not those of a minimized or maximized window.
         WindowState = FormWindowState.Normal
@@ -120,7 +120,7 @@ Partial Public Class JEGOINQR
         End If
     End Sub
 
-    Private Sub InitSelect(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InitSelect(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         x모달창카운트 = x모달창카운트 + 1
         Cursor = Cursors.WaitCursor
         KeyPreview = True

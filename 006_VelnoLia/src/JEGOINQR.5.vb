@@ -22,7 +22,7 @@ Partial Public Class JEGOINQR
 
 
     Sub DataLoad(Optional ByVal is검색버튼 As Boolean = False, Optional ByVal is다시읽기 As Boolean = False, Optional ByVal p신규등록코드 As Integer = 0)
-        If dr설정("쿼리복사") Then Exit Sub
+        If dr설정여부("쿼리복사") Then Exit Sub
         abzz = ToMiliSECOND(Now())
         acaa = x서버시계
         Me.Cursor = Cursors.WaitCursor

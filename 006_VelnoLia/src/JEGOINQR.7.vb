@@ -86,7 +86,7 @@ Partial Public Class JEGOINQR
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
-    Private Sub F스프레드초기화()
+    Private Sub acar()
         Dim chkCell As New CheckBoxCellType
         Dim i As Integer
         Dim fieldNo As Integer

@@ -383,15 +383,15 @@ Partial Public Class JEGOINQR
     End Sub
 
     Private Sub ctm품목추가_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm품목추가.Click
-        F품목추가변경(sender, e)
+        bt품목추가_Click(sender, e)
     End Sub
 
     Private Sub ctm품목조회_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm품목조회.Click
-        F품목전체출력(sender, e)
+        bt품목조회_Click(sender, e)
     End Sub
 
     Private Sub ctm품목삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm품목삭제.Click
-        F품목삭제(sender, e)
+        bt삭제_Click(sender, e)
     End Sub
 
     Private Sub ctm품목원장_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm품목최근거래.Click, bt최근거래.Click
@@ -426,7 +426,7 @@ Partial Public Class JEGOINQR
     End Sub
 
     Private Sub ctm품목수정_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm품목수정.Click
-        F품목수정(sender, e)
+        bt품목수정_Click(sender, e)
     End Sub
 
     Private Sub ctm양식변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm양식변경.Click
@@ -441,10 +441,10 @@ Partial Public Class JEGOINQR
     End Sub
 
     Private Sub ctm확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm확인.Click
-        F확인실행(sender, e)
+        F확인실행()
     End Sub
 
-    Private Sub JEGOINQR_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub JEGOINQR_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True  '//그다음 이벤트 취소

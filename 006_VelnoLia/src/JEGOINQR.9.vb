@@ -10,7 +10,7 @@ Partial Public Class JEGOINQR
 #Region " Windows Form Designer generated code "
 
 	''' <summary>
-	''' Started just before every DataLoad and 목록표시 pair in this class.
+	''' Started just before every DataLoad and acap pair in this class.
 	''' </summary>
 	Private swt As Stopwatch
 	Private m_sa유통구조 As Integer
@@ -52,15 +52,15 @@ Partial Public Class JEGOINQR
 
 #End Region
 
-	Private Sub FpItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+	Private Sub FpItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FpItem.KeyDown
 		Select Case e.KeyCode
 			Case Keys.Delete And Not is입력창포커스
 				' Marking the key handled stops the grid from also acting on it.
 				e.Handled = True
-				품목삭제(sender, e)
+				bt삭제_Click(sender, e)
 			Case Keys.Insert And Not is입력창포커스
 				e.Handled = True
-				품목추가(sender, e)
+				bt품목추가_Click(sender, e)
 			Case Keys.Space And Not is입력창포커스
 				e.Handled = True
 				' Selecting the whole text lets the next keystrokes replace the previous search
@@ -69,7 +69,7 @@ Partial Public Class JEGOINQR
 				tb품명.SelectAll()
 			Case Keys.Enter And Not is입력창포커스
 				e.Handled = True
-				품목선택()
+				F확인실행()
 		End Select
 	End Sub
 
@@ -77,7 +77,7 @@ Partial Public Class JEGOINQR
 		' Return in either the name box or the spec box runs the search, since this handler serves
 		' both.
 		If e.KeyCode = Keys.Return Then
-			검색실행(sender, e)
+			bt검색_Click(sender, e)
 		End If
 	End Sub
 
@@ -144,11 +144,11 @@ Partial Public Class JEGOINQR
 		If Not is로드완료 Then
 			Exit Sub
 		End If
-		' The row is taken before the reload because DataLoad and 목록표시 rebuild the sheet.
+		' The row is taken before the reload because DataLoad and acap rebuild the sheet.
 		Dim row As Integer = lstItem.ActiveRowIndex
 		swt.Start()
 		DataLoad(False, False, 0)
-		목록표시(False)
+		acap(False)
 		If row <= lstItem.RowCount - 1 Then
 			lstItem.SetActiveCell(row, 0)
 			lstItem.AddSelection(row, 0, 1, 1)
@@ -197,7 +197,7 @@ Partial Public Class JEGOINQR
 		swt.Start()
 		If MainUt.JEGOCHECK(al코드, Nothing) Then
 			DataLoad(False, True, 0)
-			목록표시(True)
+			acap(True)
 			If row <= lstItem.RowCount - 1 Then
 				lstItem.SetActiveCell(row, 0)
 				lstItem.AddSelection(row, 0, 1, 1)
@@ -211,7 +211,7 @@ Partial Public Class JEGOINQR
 		Me.Cursor = Cursors.Arrow
 	End Sub
 
-	Private Sub JEGOINQR_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub JEGOINQR_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 		' With config.svFINEJEGO set to 1, stock is reloaded each time the window is activated,
 		' unless a skip was requested.
 		If Not is활성화건너뜀 AndAlso config.svFINEJEGO = 1 Then
@@ -305,7 +305,7 @@ Partial Public Class JEGOINQR
 		is멀티체크 = ctm다중선택모드.Checked
 		swt.Start()
 		DataLoad(False, False, 0)
-		목록표시(False)
+		acap(False)
 	End Sub
 
 	Private Sub ctm지점재고조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm지점재고조회.Click
@@ -360,7 +360,7 @@ Partial Public Class JEGOINQR
 		frm.Show()
 	End Sub
 
-	Private Sub JEGOINQR_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub JEGOINQR_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
 		' Undoes this window's share of the shared modal-window count.
 		config.x모달창카운트 -= 1
 	End Sub
@@ -457,8 +457,8 @@ Partial Public Class JEGOINQR
 				CallByName(frm, "", CallType.Method)
 				swt.Start()
 				DataLoad(False, False, m_sa새코드)
-				목록표시(False)
-				품목찾기(m_sa코드)
+				acap(False)
+				F품목행선택(m_sa코드)
 			End If
 		End If
 		FpItem.Focus()
@@ -475,7 +475,7 @@ Partial Public Class JEGOINQR
 		util.cfg("", util.StrIF(ck거래품목만보기.Checked, "", ""))
 		swt.Start()
 		DataLoad(False, False, 0)
-		목록표시(False)
+		acap(False)
 	End Sub
 
 	Private Sub ck거래품목굵게표시_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck거래품목굵게표시.CheckedChanged
@@ -485,7 +485,7 @@ Partial Public Class JEGOINQR
 		End If
 		swt.Start()
 		DataLoad(False, False, 0)
-		목록표시(False)
+		acap(False)
 	End Sub
 
 	Private Sub ctm다중선택시순서기억_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm다중선택시순서기억.Click

@@ -124,7 +124,7 @@ Public Class JUNPO
     ''' be mirrored there. With 3 columns, the widths take positions 19 to 27, the index 28 to 29
     ''' and the flags 30 to 34.
     ''' </summary>
-    Private Sub JUNPO_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub JUNPO_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim i As Integer
         Dim fpStyle As String = ""
 
@@ -155,7 +155,7 @@ Public Class JUNPO
     ''' the kind passed by the caller, and finally one explicit 조건변경. is로딩 stays False throughout,
     ''' so the change events raised by these assignments do not rebuild the grid early.
     ''' </summary>
-    Private Sub JUNPO_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub JUNPO_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Lets the form receive key events before the focused control.
         KeyPreview = True
 

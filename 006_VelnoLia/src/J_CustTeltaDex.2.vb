@@ -29,20 +29,7 @@ Partial Class J_CustTeltaDex
     Private cfg분할Old As String
     Private cfg사원Old As String
 
-    Private Sub J_CustTeltaDex_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Each failed check shows a message and calls Close, but Close does not leave this sub, so
-        ' the second check runs even after the first fails.
-        If config.cfgFWORK_renbenor = 0 Then
-            MsgBox("", MsgBoxStyle.OkOnly)
-            Close()
-        End If
-        If Not config.ChkPass("", 85, "") Then
-            MsgBox("", MsgBoxStyle.OkOnly)
-            Close()
-        End If
-    End Sub
-
-    Private Sub J_CustTeltaDex_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub J_CustTeltaDex_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Height, Width, Top and Left are read after this line, so the restored bounds are
         ' recorded rather than the maximized or minimized ones.
         WindowState = FormWindowState.Normal

@@ -55,7 +55,17 @@ Partial Public Class J_CustTeltaDex
     ''' it applies rights and restores the saved settings. The fixed-employee block runs last, so it
     ''' overrides any employee that cfg사용자지정 loaded.
     ''' </summary>
-    Private Sub J_CustTeltaDex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub J_CustTeltaDex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Each failed check shows a message and calls Close, but Close does not leave this sub, so
+        ' the second check runs even after the first fails.
+        If config.cfgFWORK_renbenor = 0 Then
+            MsgBox("", MsgBoxStyle.OkOnly)
+            Close()
+        End If
+        If Not config.ChkPass("", 85, "") Then
+            MsgBox("", MsgBoxStyle.OkOnly)
+            Close()
+        End If
 
         aaef = New fp유틸(fp)
         ' Each row is a column name, a second value (config.xxPICGUM on the product and memo

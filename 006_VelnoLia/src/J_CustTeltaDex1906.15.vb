@@ -54,7 +54,7 @@ Partial Public Class J_CustTeltaDex1906
         For i = 0 To Me.fp.Sheets.Count - 1
 
             Try
-                tmpFP.Sheets.Add(fpUTIL.fpClone(Me.fp.Sheets(i)))
+                tmpFP.Sheets.Add(VelnoLia.fpUTIL.fpClone(Me.fp.Sheets(i)))
             Catch ex As Exception
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 sp.Close()
@@ -292,7 +292,7 @@ Partial Public Class J_CustTeltaDex1906
                     End If
 
                     If chk = False Then
-                        aavk(j)
+                        Ck거래처중복(j)
                     Else
                         fpS.Cells(j, aapd.pos("", True, True)).Value = False
                     End If
@@ -303,14 +303,14 @@ Partial Public Class J_CustTeltaDex1906
 
             Me.Cursor = System.Windows.Forms.Cursors.Default
 
-            Call aaub()
+            Call cProgress()
         Else
 
             If Not (fpS.Cells(fpS.ActiveRowIndex, aapd.pos("내부구분", True, True)).Text <> "고객" And _
                     fpS.Cells(fpS.ActiveRowIndex, aapd.pos("보험사구분", True, True)).Text <> "은행" Or _
                     CDbl(fpS.Cells(fpS.ActiveRowIndex, aapd.pos("매칭", True, True)).Text) = 1 Or _
                     fpS.Cells(fpS.ActiveRowIndex, aaqx).Text <> "") Then
-                aavk(fpS.ActiveRowIndex)
+                Ck거래처중복(fpS.ActiveRowIndex)
             End If
         End If
 

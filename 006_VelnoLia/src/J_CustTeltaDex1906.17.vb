@@ -132,7 +132,7 @@ Partial Public Class J_CustTeltaDex1906
         End If
     End Sub
 
-    Private Sub Set거래합계()
+    Private Sub 합계()
         Dim oda As OleDbDataAdapter
         Dim ocb As OleDbCommandBuilder
         Dim objCon As OleDbConnection

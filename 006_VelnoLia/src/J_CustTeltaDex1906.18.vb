@@ -4,7 +4,7 @@ Partial Public Class J_CustTeltaDex1906
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' One command created from each connection opened in aavf and passed to J_F신규번호 and aaul, so
+    ''' One command created from each connection opened in aavf and passed to J_F신규번호 and 장부생성, so
     ''' both run on the same connection.
     ''' </summary>
     Private aane As OleDbCommand
@@ -34,7 +34,7 @@ Partial Public Class J_CustTeltaDex1906
 
     ''' <summary>
     ''' Validates the active row and, if every check passes, writes its stock movement: optional
-    ''' deduction through aauv, a new number from J_F신규번호, then the record through aaul, then aave.
+    ''' deduction through aauv, a new number from J_F신규번호, then the record through 장부생성, then aave.
     ''' Any failed check shows a message and returns before a connection is opened.
     ''' </summary>
     Private Sub aavf()
@@ -137,12 +137,12 @@ Partial Public Class J_CustTeltaDex1906
             aaql = True : aaqm = False : aaqs = 0 : aaqn = True
             code = SUBS(fpS.Cells(rowIndex, aapd.pos("구분코드", True, True)).Text, 3, 8)
             ' The new number is drawn for this code on the open connection and is then passed to
-            ' aaul with the row.
+            ' 장부생성 with the row.
             Dim newNo As Integer = J_F신규번호(conn, code, aane)
             aaqm = True : aaqs = aaqs + 1
 
             '수불내역 생성]
-            aaul(rowIndex, newNo, conn, aane)
+            장부생성(rowIndex, newNo, conn, aane)
 
             '/////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 

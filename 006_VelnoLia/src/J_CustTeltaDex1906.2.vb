@@ -22,7 +22,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' Two gates run in order: the feature flag must be nonzero, then the permission check must
     ''' pass; either failure shows a message box and closes the form.
     ''' </summary>
-    Private Sub FrmLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If config.cfgFWORK_renbenor = 0 Then
             MsgBox("", MsgBoxStyle.OkOnly)
             Me.Close()
@@ -37,7 +37,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' Builds one string per setting from the current form state and writes each to user settings
     ''' only if it changed.
     ''' </summary>
-    Private Sub FrmClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Resetting to Normal first makes Height, Width, Top and Left report the restored bounds
         ' rather than the maximized or minimized ones.
         Me.WindowState = FormWindowState.Normal

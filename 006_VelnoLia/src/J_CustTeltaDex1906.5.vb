@@ -106,7 +106,7 @@ Partial Public Class J_CustTeltaDex1906
     End Sub
 
 
-    Private Sub aath(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         aanz = Now()
         aatp(sender, e)
     End Sub
@@ -156,9 +156,9 @@ Partial Public Class J_CustTeltaDex1906
         sheet.Cells(row, aapd.pos(eaFkVdCf4(2236634), True, True)).Locked = False
         If items(11) = "" Then
             If drVAL(sheet.Cells(row, aapd.pos(eaFkVdCf4(2236646), True, True)).Value, True) > 0 Then
-                aavl(eaFkVdCf4(2236656), CInt(aapc(0)), row)
+                sql_update유형(eaFkVdCf4(2236656), CInt(aapc(0)), row)
             Else
-                aavl(eaFkVdCf4(2236664), CInt(aapc(1)), row)
+                sql_update유형(eaFkVdCf4(2236664), CInt(aapc(1)), row)
             End If
 
         Else : sheet.Cells(row, aapd.pos(eaFkVdCf4(2236672), True, True)).Text = items(11)
@@ -239,14 +239,14 @@ Partial Public Class J_CustTeltaDex1906
             조건문 &= eaFkVdCf4(2237664) & 시작일 & eaFkVdCf4(2237712) & 종료일 & eaFkVdCf4(2237730) & aaqe & eaFkVdCf4(2237812) & 종료일 & eaFkVdCf4(2237830) & aaqe & eaFkVdCf4(2237946)
         End If
         쿼리문 = eaFkVdCf4(2237956) & aapx & eaFkVdCf4(2238036) & aani & eaFkVdCf4(2238068) & 조건문 & eaFkVdCf4(2238076)
-        aatr(쿼리문, 검색어)
+        LoadBankTransactions(쿼리문, 검색어)
     End Sub
     Private Sub aatq(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
         fp.FocusRenderer = Nothing
         Me.fpS.ColumnHeader.Cells(1, 0).Value = False
         lbColor거래처중복.Visible = False
         lb거래처중복.Visible = False
-        aasb(True)
+        fpS_화면조정_시디(True)
         cb입출금.SelectedIndex = 0
         aatx()
 

@@ -36,7 +36,7 @@ Partial Public Class J_CustTeltaDex1906
 
 #End Region
 
-    Private Sub J은행코드()
+    Private Sub Get은행리스트()
         If Not enOkNhWuVuCNOPbMVj.e6EgGHlmH(12300) Then Exit Sub
 
         cb은행명.Items.Clear()

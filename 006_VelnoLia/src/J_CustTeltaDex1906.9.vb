@@ -14,7 +14,7 @@ Partial Public Class J_CustTeltaDex1906
 
             If cb은행명.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2249502) Then
                 MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2249514))
-                aasb(False)
+                fpS_화면조정_시디(False)
                 Exit Sub
             End If
 
@@ -65,7 +65,7 @@ Partial Public Class J_CustTeltaDex1906
                     lbPer.Text = w_COUNT.ToString + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250296)
 
                     With dt_테이블.DefaultView(i)
-                        Call aauz(i)
+                        Call 정렬(i)
 
                         sBankVisi = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250302)))
                         sBankVisi = util.SUBS(sBankVisi, 0, 4) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250316) + util.SUBS(sBankVisi, 5, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250322) + util.SUBS(sBankVisi, 7, 2)
@@ -111,11 +111,11 @@ Partial Public Class J_CustTeltaDex1906
                         If DC > 0 Then
                             cboMode2.Items = strlboMode2
                             fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250900), True, True)).CellType = cboMode2
-                            Call aavl(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250912), aapc(0), i)
+                            Call sql_update유형(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250912), aapc(0), i)
                         Else
                             cboMode.Items = strlboMode1
                             fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250920), True, True)).CellType = cboMode
-                            Call aavl(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250932), aapc(1), i)
+                            Call sql_update유형(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2250932), aapc(1), i)
                         End If
 
                         If DC > 0 Then
@@ -287,8 +287,8 @@ Partial Public Class J_CustTeltaDex1906
 
             dadConn.Close()
 
-            Call aaub()
-            Call aasb(False)
+            Call cProgress()
+            Call fpS_화면조정_시디(False)
         End If
     End Sub
 

@@ -43,12 +43,20 @@ Partial Public Class J_LandefenCard
     ''' </summary>
     Private zkj As Integer
     Private zkk As String
+    ''' <summary>
+    ''' True when the form runs in the program, False in the designer.
+    ''' </summary>
+    Private ReadOnly Property zz_Running As Boolean
+        Get
+            Return Not Me.DesignMode
+        End Get
+    End Property
 
     ''' <summary>
     ''' The form is closed with a message when cfgFWORK_알디스 is 0, or when neither permission
     ''' "000010" nor "000011" passes ChkPass.
     ''' </summary>
-    Private Sub zkp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub zkp(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If cfgFWORK_알디스 = 0 Then MsgBox("하나씨에스는 대용량 카드 설치 사용자에 한해 사용 가능합니다.") : Close()
         If Not ChkPass("000010", 86, "") And Not ChkPass("000011", 87, "") Then MsgBox("하나씨에스 이용 권한이 없습니다.") : Close()
     End Sub
@@ -57,7 +65,7 @@ Partial Public Class J_LandefenCard
     ''' value loaded at startup, so unchanged settings are never rewritten. Nothing is saved unless
     ''' zz_Running is true.
     ''' </summary>
-    Private Sub zkq(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub zkq(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If zz_Running Then Exit Sub
         WindowState = FormWindowState.Normal
         If zjn <> zjq And zjq <> "" Then cfg(zjm, zjq)
@@ -66,7 +74,7 @@ Partial Public Class J_LandefenCard
         If rb여신.Checked Then zkb = "Y" Else zkb = "N"
         If zjz <> zkb Then cfg(zjy, zkb)
     End Sub
-    Private Sub zkr(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub zkr(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If zz_Running Then
             zke = New fp유틸(fp)
             ' Nine columns are defined, and the three amount columns use the xxPICGUM format. The

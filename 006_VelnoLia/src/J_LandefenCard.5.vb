@@ -251,7 +251,7 @@ Partial Public Class J_LandefenCard
 
         JProgressBar.Value = 50
         result파일생성()
-        zli()
+        알디스카드_발급완료()
         zlj()
 
     End Sub

@@ -85,7 +85,7 @@ Partial Public Class J_LandefenCard1906
                 Dr = MyDt.DefaultView.Item(i)
 
                 '구분 자료 처리.............
-                zwl(i)
+                색변경(i)
                 vals = {"거래입력", "입금", "출금"}
                 zsp.Items = vals
                 fpS.Columns(zrt.pos("구분", True, True)).CellType = zsp
@@ -211,7 +211,7 @@ Partial Public Class J_LandefenCard1906
                 zug(False)
                 Exit Sub
             End If
-            zuq()
+            카드매출내역불러오기()
         Else
             If cb카드명.Text = "" Then
                 MsgBox("조회할 거래처 아이디를 선택해 주세요")

@@ -69,7 +69,7 @@ Partial Public Class J_LandefenCard1906
 		' Every exit path below calls zug(False) to balance this call.
 		zug(True)
 
-		' Credit-source mode requires lb여신아이디 to be filled and runs zvf; card-company mode
+		' Credit-source mode requires lb여신아이디 to be filled and runs LoadCardList; card-company mode
 		' requires cb카드명 and runs zvg.
 		If rb여신.Checked = True Then
 			If lb여신아이디.Text = "" Then
@@ -78,7 +78,7 @@ Partial Public Class J_LandefenCard1906
 				zug(False) : Exit Sub
 			End If
 
-			zvf()
+			LoadCardList()
 		Else
 			If cb카드명.Text = "" Then
 				MsgBox("카드사를 선택해 주십시요.")

@@ -108,9 +108,9 @@ Partial Public Class J_LandefenCard1906
                 per = JProgressBar.Value / JProgressBar.Maximum * 100
                 lbPer.Text = per.ToString() & "%"
                 With vDset.DefaultView.Item(j)
-                    ' zwl(j) runs before the explicit cell writes below, so those writes win for
+                    ' 색변경(j) runs before the explicit cell writes below, so those writes win for
                     ' any column they both fill.
-                    Call zwl(j)
+                    Call 색변경(j)
                     ' The payment-method column is given a three-item combo cell type, and each
                     ' row starts as "일반(CARD)" whatever the record holds.
                     Dim items As String() = New String() {"환불금", "일반(CARD)", "미수금"}
@@ -248,11 +248,11 @@ Partial Public Class J_LandefenCard1906
     End Sub
 
     Private Sub zvh(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        ' Enter in the search box marks the key as handled and runs zvd with the same sender and
+        ' Enter in the search box marks the key as handled and runs btDB검색_Click with the same sender and
         ' event arguments, just as a search request would.
         If b.KeyCode = Keys.Enter Then
             b.Handled = True
-            zvd(a, b)
+            btDB검색_Click(a, b)
         End If
     End Sub
     Private Sub zvi(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt액셀출력.Click

@@ -277,12 +277,12 @@ Partial Public Class J_LandefenCard1906
         ' colour the loop gave them.
         For col = 0 To zsn : For row = 0 To Me.fpS.RowCount - 1 : Me.fpS.Cells(row, col).BackColor = ColorTranslator.FromHtml("#E7E7E7") : Next : Next
 
-        ' zwr is called only for an unlinked row (empty 관리부연동유무) whose 비고 is 합계 or 1, and only
+        ' fpSClick is called only for an unlinked row (empty 관리부연동유무) whose 비고 is 합계 or 1, and only
         ' when the active column is 0 or greater than 9.
         If (Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text = "합계" Or Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text = "1") And _
            Me.fpS.Cells(iRow1, zrt.pos("관리부연동유무", True, True)).Text = "" And _
            (iCol1 > 9 Or iCol1 = 0) Then
-            zwr(iRow1)
+            fpSClick(iRow1)
         End If
 
         ' Applies to unlinked VAT rows (비고 부가세 or 2) that have no account name, when the active
@@ -392,11 +392,11 @@ Partial Public Class J_LandefenCard1906
             ' before the matching routine for that mode is called.
             If Me.rb여신.Checked Then
                 If drVAL(Me.fpS.Cells(iRow1, zsk).Text, True) > 0 And Me.fpS.Cells(iRow1, iCol1).BackColor = zsv Then
-                    zwn(iRow1)
+                    거래처매칭(iRow1)
                 End If
             Else
                 If drVAL(Me.fpS.Cells(iRow1, zsg).Text, True) > 0 And Me.fpS.Cells(iRow1, iCol1).BackColor = zsv Then
-                    zwj(iRow1)
+                    예금주매칭(iRow1)
                 End If
             End If
         End If

@@ -4,7 +4,7 @@ Partial Public Class J_LandefenCard1906
 	''' <summary>
 	''' Repaints every row before overlaying the active row, so each call costs rows times columns.
 	''' </summary>
-	Private Sub A_BackColor()
+	Private Sub zvu()
 		Dim _r, _c1, _c As Integer
 		Dim zcl As Integer = fpS.ActiveRowIndex
 		Dim zc2 As Integer = fpS.ActiveColumnIndex

@@ -84,7 +84,7 @@ Partial Public Class J_LandefenCard1906
         End If
 
         If chk다중선택.Checked = False Then
-            zww()
+            추가()
             Exit Sub
 
         Else

@@ -63,7 +63,7 @@ Partial Public Class J_LandefenCard1906
     ''' the fixed-employee rule are applied. zrx and zts become True only after all of it has run,
     ''' so any code that reads them sees a fully built form.
     ''' </summary>
-    Private Sub J_LandefenCard1906_Load(a As Object, b As EventArgs)
+    Private Sub J_LandefenCard1906_Load(a As Object, b As EventArgs) Handles MyBase.Load
         ' When en("") returns True nothing is built: fp, the labels and the settings fields keep
         ' their designer state, and LoadViewSettings is never reached.
         If en("") = True Then Exit Sub

@@ -8,7 +8,7 @@ Partial Public Class J_LandefenCard1906
     ''' writes the voucher link back into it. It can also record a card-ledger entry, and it opens
     ''' the voucher sheet when the last row of the run is reached.
     ''' </summary>
-    Private Sub 자동전표처리(ByVal a As String, ByVal b As Integer, ByVal c As OleDb.OleDbConnection, ByVal d As OleDb.OleDbCommand)
+    Private Sub zvw(ByVal a As String, ByVal b As Integer, ByVal c As OleDb.OleDbConnection, ByVal d As OleDb.OleDbCommand)
 
         ' Returns before any grid read or database write when encr.G(11848) is True, so no
         ' voucher, card link or ledger entry is made for the row.

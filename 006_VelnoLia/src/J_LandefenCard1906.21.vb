@@ -54,7 +54,7 @@ Partial Public Class J_LandefenCard1906
     ''' Items 2 and 3 fill the names, 5 to 7 fill further cells, 8 and 9 are written only when
     ''' positive, 10 is used or replaced by a default, and 11 and 12 are voucher numbers.
     ''' </summary>
-    Private Sub SetMatchingRow(ByVal xSheet As FarPoint.Win.Spread.SheetView, ByVal arg_row As Integer, ByVal xMatchString As String)
+    Private Sub zvx(ByVal xSheet As FarPoint.Win.Spread.SheetView, ByVal arg_row As Integer, ByVal xMatchString As String)
 
         Dim xItems() As String
         Dim i As Integer

@@ -68,8 +68,8 @@ Partial Public Class J_LandefenCard1906
         ' For a 예금주 of "(주)AB", this condition compares against "AB" and the next one against
         ' "(주)AB". Doubling single quotes keeps a name such as "A'B" inside the SQL string
         ' literal.
-        sql &= "  where ([예금주]='" & fpS.Cells(row, fp.pos("예금주", True, True)).Text.Trim().Replace("(주)", "").Replace("'", "''") & "') "
-        sql &= "  Or ([예금주]='" & fpS.Cells(row, fp.pos("예금주", True, True)).Text.Trim().Replace("'", "''") & "') "
+        sql &= "  where ([예금주]='" & fpS.Cells(row, pos("예금주", True, True)).Text.Trim().Replace("(주)", "").Replace("'", "''") & "') "
+        sql &= "  Or ([예금주]='" & fpS.Cells(row, pos("예금주", True, True)).Text.Trim().Replace("'", "''") & "') "
         sql &= ""
         sql &= "" & strSub & ""
         sql &= ""
@@ -88,7 +88,7 @@ Partial Public Class J_LandefenCard1906
         da.Fill(dt)
         Dim frm As J_예금주매칭 = New J_예금주매칭
         frm.dt = dt
-        frm.예금주 = fpS.Cells(row, fp.pos("예금주", True, True)).Text.Trim()
+        frm.예금주 = fpS.Cells(row, pos("예금주", True, True)).Text.Trim()
         ' The dialog is modal, so isSaved and the 선택_ values are read only after it closes.
         frm.ShowDialog()
 
@@ -113,15 +113,15 @@ Partial Public Class J_LandefenCard1906
             conn2.Close()
             ' When 속성순환 reads "일반" or is blank, the stored value is replaced with 16 if the 속성
             ' column reads "순환", otherwise with 126. When it reads "순환", the stored value is kept.
-            If (fpS.Cells(row, fp.pos("속성순환", True, True)).Text = "일반") Or (fpS.Cells(row, fp.pos("속성순환", True, True)).Text = "") Then
-                If (fpS.Cells(row, fp.pos("속성", True, True)).Text = "순환") Then
+            If (fpS.Cells(row, pos("속성순환", True, True)).Text = "일반") Or (fpS.Cells(row, pos("속성순환", True, True)).Text = "") Then
+                If (fpS.Cells(row, pos("속성", True, True)).Text = "순환") Then
                     속성순환 = 16
                 Else
                     속성순환 = 126
                 End If
                 temp거래처코드 = CInt(sel거래처코드)
                 temp거래처 = sel거래처
-            ElseIf (fpS.Cells(row, fp.pos("속성순환", True, True)).Text = "순환") Then
+            ElseIf (fpS.Cells(row, pos("속성순환", True, True)).Text = "순환") Then
                 temp거래처코드 = CInt(sel거래처코드)
                 temp거래처 = sel거래처
             End If
@@ -131,8 +131,8 @@ Partial Public Class J_LandefenCard1906
 
             ' The number goes into 속성순환, and its label from config.GURARR goes into 속성, so the two
             ' columns stay consistent.
-            fpS.Cells(row, fp.pos("속성순환", True, True)).Text = CStr(속성순환)
-            fpS.Cells(row, fp.pos("속성", True, True)).Text = config.GURARR(속성순환)
+            fpS.Cells(row, pos("속성순환", True, True)).Text = CStr(속성순환)
+            fpS.Cells(row, pos("속성", True, True)).Text = config.GURARR(속성순환)
             set조회기간금액표시(temp거래처코드, row)
         End If
     End Sub
@@ -154,19 +154,19 @@ Partial Public Class J_LandefenCard1906
             Dim cnt2 = 0
             For i = 0 To fpS.RowCount - 1
                 ' Only rows whose check cell Value is True take part.
-                If fpS.Cells(i, fp.pos("", True, True)).Value = True Then
+                If fpS.Cells(i, pos("", True, True)).Value = True Then
                     ' Keeps the part of 예금주 that util.SUBS returns for 3 and 8, with spaces
                     ' removed. Because it is overwritten on each pass, it ends up holding the
                     ' value from the last checked row.
-                    Dim tempStr = Replace(util.SUBS(fpS.Cells(i, fp.pos("예금주", True, True)).Text, 3, 8), " ", "")
+                    Dim tempStr = Replace(util.SUBS(fpS.Cells(i, pos("예금주", True, True)).Text, 3, 8), " ", "")
 
-                    If util.drVAL(fpS.Cells(i, fp.pos("전표지정의뢰", True, True)).Text, True) = 1 Then
+                    If util.drVAL(fpS.Cells(i, pos("전표지정의뢰", True, True)).Text, True) = 1 Then
                         MsgBox("전표지정 의뢰한 건은 해지가 불가능합니다.")
                         Return
                     Else
                         ' A checked row in 출고 or 반품 state ends the click silently, before any row
                         ' has been released.
-                        If (fpS.Cells(i, fp.pos("상태", True, True)).Text = "출고" Or fpS.Cells(i, fp.pos("상태", True, True)).Text = "반품") Then
+                        If (fpS.Cells(i, pos("상태", True, True)).Text = "출고" Or fpS.Cells(i, pos("상태", True, True)).Text = "반품") Then
                             '출고나 반품건은 해지가 불가능함
                             Return
                         Else
@@ -189,10 +189,10 @@ Partial Public Class J_LandefenCard1906
             ' are released. Answering anything but Yes returns before any release.
             cnt선택행 = cnt선택행 - 1
             For i = 0 To fpS.RowCount - 1
-                If fpS.Cells(i, fp.pos("", True, True)).Value = True Then
+                If fpS.Cells(i, pos("", True, True)).Value = True Then
                     cnt2 = cnt2 + 1
                     If 순서 = cnt2 Then
-                        If fpS.Cells(i, fp.pos("전표번호", True, True)).Text <> "" Then
+                        If fpS.Cells(i, pos("전표번호", True, True)).Text <> "" Then
                             Dim msgAns5 As MsgBoxResult = MsgBox("전표지정 해지시 매입처리한 전표도 자동으로 삭제합니다.", MsgBoxStyle.YesNo)
                             If msgAns5 <> MsgBoxResult.Yes Then
                                 Return
@@ -206,21 +206,21 @@ Partial Public Class J_LandefenCard1906
             ' nothing selected.
             fpS.ColumnHeader.Cells(1, 0).Value = False
             For i = 0 To fpS.RowCount - 1
-                fpS.Cells(i, fp.pos("", True, True)).Value = False
+                fpS.Cells(i, pos("", True, True)).Value = False
             Next
             set속성()
         Else
             ' Single mode works on ActiveRowIndex, whether or not that row is checked.
-            If util.drVAL(fpS.Cells(fpS.ActiveRowIndex, fp.pos("전표지정의뢰", True, True)).Text, True) = 1 Then
+            If util.drVAL(fpS.Cells(fpS.ActiveRowIndex, pos("전표지정의뢰", True, True)).Text, True) = 1 Then
                 MsgBox("전표지정 의뢰한 건은 해지가 불가능합니다.")
                 Return
             Else
-                If (fpS.Cells(fpS.ActiveRowIndex, fp.pos("상태", True, True)).Text = "출고" Or fpS.Cells(fpS.ActiveRowIndex, fp.pos("상태", True, True)).Text = "반품") Then
+                If (fpS.Cells(fpS.ActiveRowIndex, pos("상태", True, True)).Text = "출고" Or fpS.Cells(fpS.ActiveRowIndex, pos("상태", True, True)).Text = "반품") Then
                     Return
                 Else
                     ' The question is asked only when a 전표번호 exists. Answering No leaves the row
                     ' assigned.
-                    If fpS.Cells(fpS.ActiveRowIndex, fp.pos("전표번호", True, True)).Text <> "" Then
+                    If fpS.Cells(fpS.ActiveRowIndex, pos("전표번호", True, True)).Text <> "" Then
                         Dim msgAns As MsgBoxResult = MsgBox("전표지정 해지시 매입처리한 전표도 자동으로 삭제합니다.", MsgBoxStyle.YesNo)
                         If msgAns = MsgBoxResult.No Then
                             Return
@@ -238,13 +238,13 @@ Partial Public Class J_LandefenCard1906
     ''' touched.
     ''' </summary>
     Private Sub 색변경(row As Integer)
-        fpS.Cells(row, fp.pos("", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("전표번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("주문번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("품번", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("속성순환", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("상태", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("전표지정의뢰", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("전표번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("주문번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("품번", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("속성순환", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("상태", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("전표지정의뢰", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         fpS.Cells(row, pos거래처코드).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         fpS.Cells(row, pos거래처).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
     End Sub
@@ -253,13 +253,13 @@ Partial Public Class J_LandefenCard1906
     ''' Same centering as 색변경 except for the 속성순환 column, which is left as it is.
     ''' </summary>
     Private Sub 색변경미지정(row As Integer)
-        fpS.Cells(row, fp.pos("", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
-        fpS.Cells(row, fp.pos("전표번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("주문번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("품번", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("상태", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        fpS.Cells(row, fp.pos("전표지정의뢰", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("전표번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("주문번호", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("품번", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("상태", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        fpS.Cells(row, pos("전표지정의뢰", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
 
         fpS.Cells(row, pos거래처코드).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
@@ -281,7 +281,7 @@ Partial Public Class J_LandefenCard1906
 
         Dim sql As String = " SELECT top 15 [거래처코드],[업체명], Max([매출일자]) as 최근매출일자,[사원],[관리3] "
         sql &= "  FROM [거래처] "
-        sql &= "  where ([거래처명]='" & fpS.Cells(row, fp.pos("거래처명", True, True)).Text.Trim().Replace("'", "''") & "') "
+        sql &= "  where ([거래처명]='" & fpS.Cells(row, pos("거래처명", True, True)).Text.Trim().Replace("'", "''") & "') "
         sql &= ""
         sql &= "" & strSub & ""
         sql &= ""
@@ -294,7 +294,7 @@ Partial Public Class J_LandefenCard1906
         da.Fill(dt)
         Dim frm As J_예금주매칭 = New J_예금주매칭
         frm.dt = dt
-        frm.예금주 = fpS.Cells(row, fp.pos("거래처명", True, True)).Text.Trim()
+        frm.예금주 = fpS.Cells(row, pos("거래처명", True, True)).Text.Trim()
         frm.ShowDialog()
 
         If frm.isSaved Then

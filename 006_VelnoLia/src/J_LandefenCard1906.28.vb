@@ -254,7 +254,7 @@ Partial Public Class J_LandefenCard1906
                 ' The column whose header is "" is the row's selection tick.
                 fpS.Cells(행, zrt.pos("", True, True)).Value = True
 
-                zws(조직코드, 행)
+                get_danga(조직코드, 행)
 
             End If
 

@@ -32,7 +32,7 @@ Partial Public Class J_LandefenCard1906
         Me.lbColor거래처중복.Visible = False
         Me.lb거래처중복.Visible = False
 
-        If zts Then zwp()
+        If zts Then set조회기간금액표시()
 
         If rb카드사.Checked = True Then
             cb검색.Items.Clear()
@@ -334,7 +334,7 @@ Partial Public Class J_LandefenCard1906
                 zug(False)
                 Exit Sub
             End If
-            zuo()
+            Call_다운로드()
             J_config.isErrorExist = False
             zun()
         Else

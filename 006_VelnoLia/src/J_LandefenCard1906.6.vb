@@ -105,7 +105,7 @@ Partial Public Class J_LandefenCard1906
 
         result파일생성()
 
-        zup()
+        up_Job()
     End Sub
 
     ''' <summary>

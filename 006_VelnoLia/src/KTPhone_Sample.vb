@@ -72,7 +72,7 @@ Partial Friend Class KTPhone_Sample
     ''' Creates the phone object and both child windows, then puts default selections into the
     ''' option combos.
     ''' </summary>
-    Private Sub KTPhone_Sample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KTPhone_Sample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         g_pKTPhone = New KTPHONEMANAGERLib.KTPhoneManager
 
         g_pUserMsgWnd = New KT_frmUserMsg

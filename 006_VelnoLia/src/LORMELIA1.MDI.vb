@@ -13,8 +13,8 @@ Partial Public Class MainMenuSelector
 	Friend WithEvents Menu판매1_23 As System.Windows.Forms.MenuItem
 #End Region
 	
-	Private Sub MainMenuSelector1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub MainMenuSelector1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		PUBARRAY()
-		MENULOAD()
+		메뉴선택_등록()
 	End Sub
 End Class

@@ -13,4 +13,7 @@ Partial Class Main
             Return Not HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
+    Private ReadOnly xFN값 As String = HiddenRuntime.eaFkVdCf4("xFN값")
+    Private ReadOnly xFN값중 As String = HiddenRuntime.eaFkVdCf4("xFN값중")
+    Private ReadOnly 이동체크 As String = HiddenRuntime.eaFkVdCf4("이동체크")
 End Class

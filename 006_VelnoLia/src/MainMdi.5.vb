@@ -33,7 +33,7 @@ Partial Public Class MainMdi
     ''' <summary>
     ''' Places the window at the top-left corner of the screen.
     ''' </summary>
-    Private Sub MainMdi_Load(ByVal a As Object, ByVal b As EventArgs)
+    Private Sub MainMdi_Load(ByVal a As Object, ByVal b As EventArgs) Handles MyBase.Load
         Me.Top = 0
         Me.Left = 0
 
@@ -54,7 +54,7 @@ Partial Public Class MainMdi
             afuk.Abort()
         End If
     End Sub
-    Private Sub MainMdi_FormClosing(ByVal a As Object, ByVal b As FormClosingEventArgs)
+    Private Sub MainMdi_FormClosing(ByVal a As Object, ByVal b As FormClosingEventArgs) Handles Me.FormClosing
         ' The threads are stopped before anything else, so they stop even on the path that skips
         ' saving; when config.x종료 is set, F환경저장 is not called.
         kill스레드()
@@ -65,7 +65,7 @@ Partial Public Class MainMdi
     ''' <summary>
     ''' 엔터키로 기본 메뉴를 실행하고 Esc키로 메인폼을 닫는다.
     ''' </summary>
-    Private Sub MainMdi_KeyDown(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs)
+    Private Sub MainMdi_KeyDown(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
 
         ' Keys are ignored while the focused control has this particular name, so Enter and Esc

@@ -227,7 +227,7 @@ Partial Public Class MainMdi
     ''' ReDim or an assignment, so reading its Length or an element before then throws; the same
     ''' holds for s_목록, bt_icon, bt_icon_line and s_icon_name.
     ''' </summary>
-    Private bt_arr() As Button		 '선언!!
+    Private a즐겨찾기버튼() As Button		 '선언!!
     ''' <summary>
     ''' An ArrayList stores its items as Object, so values read back need a cast; the field is
     ''' Nothing until it is created with New.
@@ -264,7 +264,7 @@ Partial Public Class MainMdi
     Private image_background As Image
 
     ' 달력
-    Private c달력 As C달력
+    Private o달력 As C달력
     Private i_월 As Integer
 
     Private b_삭제여부 As Boolean
@@ -282,10 +282,10 @@ Partial Public Class MainMdi
     ''' <summary>
     ''' Nothing until a schedule object is assigned.
     ''' </summary>
-    Private sche_scheduler As CSchedule
+    Private o일정 As CSchedule
 
     Private tr_핸드폰 As Threading.Thread
-    Private tr_스케줄러 As Threading.Thread
+    Private th일정 As Threading.Thread
     Private tr_home As Threading.Thread
     ''' <summary>
     ''' These Public request flags start False and, being Public, can be set by code outside the

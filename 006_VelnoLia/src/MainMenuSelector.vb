@@ -90,36 +90,36 @@ Partial Public Class MainMenuSelector
     ''' back with CType or DirectCast when read. Indexes are zero-based, so a list of three items
     ''' accepts 0 to 2, and reading at 3 throws ArgumentOutOfRangeException.
     ''' </summary>
-    Private menuList1 As System.Collections.ArrayList
-    Private menuList2 As System.Collections.ArrayList
-    Private menuList3 As System.Collections.ArrayList
-    Private menuList4 As System.Collections.ArrayList
-    Private menuList5 As System.Collections.ArrayList
-    Private menuList6 As System.Collections.ArrayList
-    Private menuList7 As System.Collections.ArrayList
-    Private menuList8 As System.Collections.ArrayList
-    Private menuList9 As System.Collections.ArrayList
-    Private menuList10 As System.Collections.ArrayList
-    Private menuList11 As System.Collections.ArrayList
-    Private menuList12 As System.Collections.ArrayList
-    Private menuList13 As System.Collections.ArrayList
-    Private menuList14 As System.Collections.ArrayList
-    Private menuList15 As System.Collections.ArrayList
-    Private menuList16 As System.Collections.ArrayList
-    Private menuList17 As System.Collections.ArrayList
-    Private menuList18 As System.Collections.ArrayList
-    Private menuList19 As System.Collections.ArrayList
-    Private menuList20 As System.Collections.ArrayList
-    Private menuList21 As System.Collections.ArrayList
-    Private menuList22 As System.Collections.ArrayList
-    Private menuList23 As System.Collections.ArrayList
-    Private menuList24 As System.Collections.ArrayList
-    Private menuList25 As System.Collections.ArrayList
+    Private agij As System.Collections.ArrayList
+    Private agik As System.Collections.ArrayList
+    Private agil As System.Collections.ArrayList
+    Private agim As System.Collections.ArrayList
+    Private agin As System.Collections.ArrayList
+    Private agio As System.Collections.ArrayList
+    Private agip As System.Collections.ArrayList
+    Private agiq As System.Collections.ArrayList
+    Private agir As System.Collections.ArrayList
+    Private agis As System.Collections.ArrayList
+    Private agit As System.Collections.ArrayList
+    Private agiu As System.Collections.ArrayList
+    Private agiv As System.Collections.ArrayList
+    Private agiw As System.Collections.ArrayList
+    Private agix As System.Collections.ArrayList
+    Private agiy As System.Collections.ArrayList
+    Private agiz As System.Collections.ArrayList
+    Private agja As System.Collections.ArrayList
+    Private agjb As System.Collections.ArrayList
+    Private agjc As System.Collections.ArrayList
+    Private agjd As System.Collections.ArrayList
+    Private agje As System.Collections.ArrayList
+    Private agjf As System.Collections.ArrayList
+    Private agjg As System.Collections.ArrayList
+    Private agjh As System.Collections.ArrayList
     ''' <summary>
     ''' An ArrayList grows its capacity by doubling when full, so Add does not fail for lack of room
     ''' in normal use. Count, not Capacity, gives the number of elements actually stored, and it
     ''' starts at 0 after New.
     ''' </summary>
-    Private menuList26 As System.Collections.ArrayList
+    Private agji As System.Collections.ArrayList
 
 End Class

@@ -315,7 +315,7 @@ End Function
 ''' is 0, and if any are found it hands them to frmMisuJego and returns the result of F무화면실행.
 ''' </summary>
 <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)> _
-Function JEGOCHECK(ByVal oDr As VelnoLia.Dr_Web, Optional ByVal al처리품목 As ArrayList = Nothing, Optional ByVal al처리지점 As ArrayList = Nothing) As Boolean ' 정확한 재고 체크 
+Function JEGOCHECK(ByVal oDr As VelnoLia.Dr_Web, ByVal al처리품목 As ArrayList, ByVal al처리지점 As ArrayList) As Boolean ' 정확한 재고 체크 
     ' Any svFJEGO value other than exactly 1 skips the check and lets the caller go on.
     If oDr.svFJEGO <> 1 Then Return True
     Dim strsql As String, Adapt1 As OleDb.OleDbDataAdapter, DTab2 As DataTable, ii As Integer

@@ -4,7 +4,7 @@ Partial Module MainUt
     ''' field at 1-based position mSel in that list: the filter, the sort order and the field name.
     ''' MRANGE1 and MRANGE2 are the lower and upper bounds as entered.
     ''' </summary>
-    Public Function NTXSEL(ByVal WORK As String, ByVal mSel As Integer, Optional ByVal MRANGE1 As String = "", Optional ByVal MRANGE2 As String = "") As String()
+    Public Function NTXSEL(ByVal WORK As String, Optional ByVal mSel As Integer = -1, Optional ByVal MRANGE1 As String = "", Optional ByVal MRANGE2 As String = "") As String()
         Dim sOrder As String
         Dim sField As String
         Dim sWhere As String

@@ -2,7 +2,7 @@ Partial Module MainUt
 #Region "DB 구조 업데이트 <- > 외부"
     '    모듈 안에서 직접 Call가능
     '    updateCnn을 별도로 할당할 경우가 있음. 그러한 경우 수정 : 20080416
-    Public Sub DB구조업데이트(ByVal connUpdate As OleDb.OleDbConnection, ByVal c갱신할DB종류 As String)
+    Public Sub DB구조업데이트(ByVal connUpdate As OleDb.OleDbConnection, Optional ByVal c갱신할DB종류 As String = "")
 
     ' Table names whose position doubles as the index into table_schema, so the order here fixes
     ' which schema slot each table gets; column entries in table_array find their slot through

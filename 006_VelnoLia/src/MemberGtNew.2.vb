@@ -9,7 +9,7 @@ Partial Public Class MemberGtNew
     ''' is not OK, a Yes/No prompt appears and No keeps the form open. bt저장 sets OK before Close, so
     ''' a successful save closes without asking, while bt취소 and a failed save still prompt.
     ''' </summary>
-    Private Sub MemberGtNew_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MemberGtNew_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If 이메일체크() = False Then e.Cancel = True : Exit Sub
         If agtl = True AndAlso Me.DialogResult <> DialogResult.OK Then
             If MsgBox("변경된 사항이 있습니다", MsgBoxStyle.YesNo, MUV("VqhPkCjA")) = MsgBoxResult.No Then
@@ -22,7 +22,7 @@ Partial Public Class MemberGtNew
     ''' When Mdi_Main.bWebServer is "1", the method returns at once: no record is loaded, no change
     ''' handlers are attached, and agtm stays False.
     ''' </summary>
-    Private Sub MemberGtNew_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MemberGtNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Mdi_Main.bWebServer = "1" Then Exit Sub
         Me.KeyPreview = True
         Me.cb이메일.SelectedIndex = 0

@@ -58,16 +58,16 @@ Partial Public Class MemberGtNew
     ''' The form's private state starts with these values: the two Boolean flags start False, the
     ''' status string starts empty, and the photo-save flag starts True rather than False.
     ''' </summary>
-    Private Chk_비활성화 As Boolean = False
-    Private glb수정상태 As Boolean = False
-    Private glb존재여부 As String = ""
+    Private agtl As Boolean = False
+    Private agtm As Boolean = False
+    Private agtn As String = ""
     ''' <summary>
     ''' gli저장위치 and gli저장행 have no initializer, so they start at 0, and glb저장파일 starts as Nothing,
     ''' not an empty string, which matters for any comparison or length check made before it is set.
     ''' </summary>
-    Private gli저장위치 As Integer
+    Private agto As Integer
     Private glb저장파일 As String
-    Private gli저장행 As Integer
+    Private agtq As Integer
     Private glb사진저장실패 As Boolean = True
 
 
@@ -76,7 +76,7 @@ Partial Public Class MemberGtNew
     ''' must already hold a usable value by then; creating an OleDbConnection does not open it, so
     ''' nothing touches the database yet.
     ''' </summary>
-    Dim Conn As OleDbConnection = New OleDbConnection(ConnStr)
+    Dim agts As OleDbConnection = New OleDbConnection(ConnStr)
 
     ''' <summary>
     ''' These ADO.NET objects are only declared here and stay Nothing until assigned. An
@@ -84,16 +84,16 @@ Partial Public Class MemberGtNew
     ''' from the adapter's select command, so the select must return key columns for updates to
     ''' work.
     ''' </summary>
-    Dim mgn_Comm As System.Data.OleDb.OleDbCommand
-    Dim mgn_Cmdbd As System.Data.OleDb.OleDbCommandBuilder
+    Dim agtt As System.Data.OleDb.OleDbCommand
+    Dim agtu As System.Data.OleDb.OleDbCommandBuilder
 
-    Dim glDs_mgn As System.Data.DataTable
-    Dim glDA_mgn As System.Data.OleDb.OleDbDataAdapter
+    Dim agtv As System.Data.DataTable
+    Dim agtw As System.Data.OleDb.OleDbDataAdapter
 
     ''' <summary>
-    ''' Like the other Boolean fields, Chk_New defaults to False, and the constructor sets it again.
+    ''' Like the other Boolean fields, agtx defaults to False, and the constructor sets it again.
     ''' </summary>
-    Dim Chk_New As Boolean
+    Dim agtx As Boolean
 
     Private gl이전ImeMode As System.Windows.Forms.ImeMode
 
@@ -108,9 +108,9 @@ Partial Public Class MemberGtNew
         CenterToScreen()
         i_scale = False     'mdiMain.Chk_Full
 
-        ' Chk_New already defaults to False, so this assignment only makes the starting state
+        ' agtx already defaults to False, so this assignment only makes the starting state
         ' explicit.
-        Chk_New = False
+        agtx = False
 
     End Sub
 

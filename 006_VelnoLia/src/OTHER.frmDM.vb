@@ -12,7 +12,7 @@ Partial Public Class frmDM
     ''' checkbox choice is written under pdd only if it differs from pdg, the value loaded at
     ''' startup, so an unchanged choice causes no write.
     ''' </summary>
-    Private Sub pdv(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub pdv(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         fpUTIL.F폭저장(fpS, pct, pcw)
         fpUTIL.F폭저장(Fp거래S, pcr, pcv)
         Dim v As String = ""
@@ -23,7 +23,7 @@ Partial Public Class frmDM
     ''' Load-time setup. pdr and pds must have spFIELD and spEXTEND assigned before fp정의 runs. pdy
     ''' runs last, and only after it returns is pdp set to True.
     ''' </summary>
-    Private Sub pdw(ByVal a As Object, ByVal b As System.EventArgs)
+    Private Sub pdw(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Me.KeyPreview = True
         Me.Fp2.Visible = False

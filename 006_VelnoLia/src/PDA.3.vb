@@ -10,7 +10,7 @@ Partial Public Class PDA
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub aisi(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub aisi(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         '클라이언트 설정 업데이트
         Dim S As String
@@ -58,7 +58,7 @@ Partial Public Class PDA
 
     End Sub
 
-    Private Sub aisk(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub aisk(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If config.cfgFCOLOR = 0 Then
             Me.BackColor = System.Drawing.SystemColors.Control
@@ -217,7 +217,7 @@ Partial Public Class PDA
         ck입고가제외전송.Checked = util.BooIF(util.SUBS(airx, 29, 1) = "1", True, False)
 
         ' PDA 컨넥션
-        If aisg = False Then aisy(sender, e)
+        If aisg = False Then bt연결_EnabledChanged(sender, e)
 
         MainUt.F복수공급자컨트롤제어(bt복수공급자선택)
 

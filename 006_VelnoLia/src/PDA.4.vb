@@ -8,6 +8,8 @@ Partial Public Class PDA
 
     Dim airj As RAPI
     Dim airy, aisf As String
+    Dim airv, airw, airx As String  '클라이언트 설정: 설정키, 기본값, 읽은값
+    Dim aisg As Boolean
 
     Private Sub btPDA전표작성_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPDA전표작성.Click
         ' ASCAN returning -1 means cfgFWORK is not one of the listed codes, so only those work
@@ -94,8 +96,8 @@ Partial Public Class PDA
             Exit Sub
         End Try
 
-        ' aitg(True) and the voucher conversion run only after authentication has passed.
-        aitg(True)
+        ' F진행현황끝(True) and the voucher conversion run only after authentication has passed.
+        F진행현황끝(True)
         F전표변환()
 
 

@@ -7,7 +7,7 @@ Partial Public Class PDA
     ''' <summary>
     ''' Handles the base-data download button by checking the device link unless isScheduleTransMode
     ''' is set, then passing a sort-order check and the MISUCHECK gate. It then copies two XDIR
-    ''' files to arsPath on the device through mRapi, calls F기초자료RT(True), and starts F기초자료만들기 on a
+    ''' files to arsPath on the device through mRapi, calls F진행현황끝(True), and starts F기초자료만들기 on a
     ''' background thread.
     ''' </summary>
     Dim mRapi As OpenNETCF.Desktop.Communication.RAPI
@@ -16,6 +16,16 @@ Partial Public Class PDA
 
     Dim guitherad As Thread
     Dim isScheduleTransMode As Boolean
+
+    ''' <summary>
+    ''' Connects the device link (the same RAPI object the connect button uses) when it is not
+    ''' connected yet, and tells whether a device answered.
+    ''' </summary>
+    Private Function F연결() As Boolean
+        If mRapi Is Nothing Then mRapi = airj
+        If Not mRapi.Connected Then mRapi.Connect(False, -1)
+        Return mRapi.Connected
+    End Function
 
     Private Sub bt기초자료다운로드_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt기초자료다운로드.Click
         If Not isScheduleTransMode Then
@@ -57,7 +67,7 @@ Partial Public Class PDA
         End Try
         Me.Cursor = Cursors.Arrow
 
-        F기초자료RT(True)
+        F진행현황끝(True)
 
         ' Each click stores a new thread in guitherad without waiting for an earlier one.
         guitherad = New Thread(AddressOf F기초자료만들기)

@@ -16,7 +16,7 @@ Partial Public Class PDA
     ''' F거래내역_기간기준, airu and airo receive the rows those methods build, and airq and airt are only
     ''' searched with DefaultView.Find, apart from the price written into airq in F최종매입단가만들기.
     ''' </summary>
-    Dim airn, airo, airq, airt, airu As DataTable
+    Dim airl, airm, airn, airo, airp, airq, airr, airs, airt, airu As DataTable
 
 #Region "최종매입단가로 단가 생성"
 #Region "도매방식 단가"

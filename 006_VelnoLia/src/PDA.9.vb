@@ -228,7 +228,7 @@ Partial Public Class PDA
         MsgBox("CPU점검")
         Exit Sub
     End Select
-    aitg(True)
+    F진행현황끝(True)
     airz = New System.Threading.Thread(AddressOf bt셋업파일전송_End)
     airz.Start()
   End Sub
@@ -307,8 +307,8 @@ Partial Public Class PDA
       Exit Sub
     End If
 
-    aitg(True)
-    airz = New System.Threading.Thread(AddressOf aitd)
+    F진행현황끝(True)
+    airz = New System.Threading.Thread(AddressOf F최종매출특별단가변환)
     airz.Start()
   End Sub
 

@@ -23,6 +23,16 @@ Partial Public Class PDA
         Call _전용변수초기화()
     End Sub
 
+    ''' <summary>
+    ''' Makes the device link and sets the key and default of the client settings string that Load
+    ''' reads (airx) and closing writes: 29 characters, see aisi.
+    ''' </summary>
+    Private Sub _전용변수초기화()
+        airj = New RAPI
+        airv = "PDA설정"
+        airw = "0000" & "00" & "000000" & "1" & "0" & "000000" & "0" & Space(6) & "00"
+    End Sub
+
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         ' disposing is True only on an explicit Dispose call, so components is released only

@@ -37,13 +37,13 @@ Partial Public Class POSconfig
         frm.ShowDialog()
     End Sub
 
-    Private Sub POSconfig_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub POSconfig_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim gubunStr As String
         ' Stores "카드제외" when card payments are excluded from the cash drawer, otherwise "0".
         cfg(gubunStr, StrIF(ck금전함카드결제제외.Checked, "카드제외", "0"))
     End Sub
 
-    Private Sub POSconfig_Load(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub POSconfig_Load(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Dim gubunStr As String
         Dim gubunDecimal As Decimal
@@ -231,21 +231,21 @@ Partial Public Class POSconfig
         If SetInfo.JijomCode > 0 Then
             If gu.Find(SetInfo.JijomCode) Then
                 lblJijomCode.Text = gu.Info("코드").ToString
-                lblJiJomName.Text = gu.Info("거래처명")
+                lblJiJomName.Text = gu.Info()("거래처명")
             End If
         End If
 
         If SetInfo.SomaeCode > 0 Then
             If gu.Find(SetInfo.SomaeCode) Then
                 lblSomaeCode.Text = gu.Info("코드").ToString
-                lblSomaeName.Text = gu.Info("거래처명")
+                lblSomaeName.Text = gu.Info()("거래처명")
             End If
         End If
 
         If SetInfo.DcCode > 0 Then
             If gd.Find(SetInfo.DcCode) Then
                 lblDcCode.Text = gd.Info("코드").ToString
-                lblDcName.Text = gd.Info("품목명")
+                lblDcName.Text = gd.Info()("품목명")
             End If
         End If
 

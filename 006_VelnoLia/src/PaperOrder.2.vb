@@ -50,7 +50,7 @@ Partial Public Class PaperOrder : Inherits System.Windows.Forms.Form
     ''' KeyPreview lets the form see key presses before the focused control does. Sheet setup in
     ''' Load always runs; 계좌변경보여주기 runs only when isPaperOrder1510호출 is False.
     ''' </summary>
-    Private Sub Paper주문서_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Paper주문서_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
 
         Load()

@@ -20,7 +20,7 @@ Public Class PassLevel
     Dim ck As FarPoint.Win.Spread.CellType.CheckBoxCellType
     Dim block_검색 As Boolean
     '------------------------------------------------------------------------------------------------------------------
-    Private Sub PassLevel_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub PassLevel_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If bt저장.Enabled AndAlso MsgBox("", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
             Call F항목수정이벤트처리(sender, e)
         End If

@@ -9,10 +9,24 @@ Partial Public Class SILSA
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' The screen's layout setting: cfg키 names it and cfg기본값 stands in when nothing is stored;
+    ''' cfgCUR keeps the string read at load, so closing writes only a changed layout, and cfg조건 is
+    ''' its part from character 19 on.
+    ''' </summary>
+    Dim cfg키 As String
+    Dim cfg기본값 As String
+    Dim cfgCUR As String
+    Dim cfg조건 As String
+    ''' <summary>
+    ''' Horizontal resolution of the screen, read at load.
+    ''' </summary>
+    Dim xDPI As Single
+
+    ''' <summary>
     ''' Runs before the window closes: pending counts are offered for saving first, and if
     ''' F자료저장(False) returns False the close is cancelled and the layout is not stored.
     ''' </summary>
-    Private Sub SILSA_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub SILSA_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restoring the normal state first means the size and position written below are those of
         ' the normal window rather than a maximized or minimized one.
         Me.WindowState = FormWindowState.Normal
@@ -35,7 +49,7 @@ Partial Public Class SILSA
         If cfgCUR <> CUR Then cfg(cfg키, CUR)
     End Sub
 
-    Private Sub SILSA_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SILSA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim g As Graphics
 
         ' Lets the form see key presses before the focused control does.
@@ -53,14 +67,14 @@ Partial Public Class SILSA
         up이월연도.Minimum = svSTARTYEAR
         up이월연도.Maximum = x가상시계.Year
         up이월연도.Value = up이월연도.Maximum
-        mk이월연도 = up이월연도.Value
+        n작업연도 = up이월연도.Value
         '--------------------------------------------
 
         ctm품목최근거래.Enabled = ChkPass("500169", 23, "")
         ctm최근판매현황.Enabled = ChkPass("500173", 71, "")
         ctm품목원장.Enabled = ChkPass("500179", 3, "") And ChkPass("500181", 4, "")
         ' Building the branch list and the category list, and checking the head office radio
-        ' button, all raise change events. is로딩완료 is still False at this point, so those handlers
+        ' button, all raise change events. bLoadFlag is still False at this point, so those handlers
         ' return without saving.
         Call F지점콤보만들기()
         Call coRELOAD()
@@ -76,7 +90,7 @@ Partial Public Class SILSA
         Me.ctm로트재고초기화0처리.Enabled = F특수업종(14)
 
         ' Handlers that save and reset the grid run only after this flag is set.
-        is로딩완료 = True
+        bLoadFlag = True
 
         g = Me.CreateGraphics()
         Try
@@ -119,7 +133,7 @@ Partial Public Class SILSA
         ' Visibility is set before the loading check so the branch combo is already correct during
         ' startup.
         Me.cb지점.Visible = Me.rd지점.Checked
-        If Not Me.is로딩완료 Then
+        If Not Me.bLoadFlag Then
             Exit Sub
         End If
 
@@ -131,12 +145,12 @@ Partial Public Class SILSA
         Me.lb거래처코드.Enabled = Me.rd지점.Checked
 
         If Me.rd본사.Checked = True Then
-            ' nF_지점 selects the save path in SAVE: 1 writes the head office count, 2 writes the
+            ' alsz selects the save path in SAVE: 1 writes the head office count, 2 writes the
             ' branch count for the code in lb거래처코드.
-            nF_지점 = 1
+            alsz = 1
             Me.Text = "실사입력---(본사)"
         Else
-            nF_지점 = 2
+            alsz = 2
             Me.Text = "실사입력---( " & Me.cb지점.Text
         End If
 
@@ -147,7 +161,7 @@ Partial Public Class SILSA
     End Sub
     Private Sub cb지점_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb지점.SelectedIndexChanged
 
-        If Not Me.is로딩완료 Then
+        If Not Me.bLoadFlag Then
             Exit Sub
         End If
 
@@ -230,8 +244,8 @@ Partial Public Class SILSA
         Fps대분류.Columns(0).Width = 40
         Fps대분류.Columns(1).Width = 200
 
-        unicls2 = New fp유틸(fp)
-        With unicls2
+        altd = New fp유틸(fp)
+        With altd
             .spFIELD = New String(,) {{"품목코드", "", ""}, _
                                       {"품명", "", ""}, _
                                       {"단위", "", ""}, _
@@ -257,10 +271,10 @@ Partial Public Class SILSA
 
         fpS.SelectionPolicy = FarPoint.Win.Spread.Model.SelectionPolicy.Single
         fpS.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
-        fpS.ColumnHeader.Cells(0, unicls2.pos("환산율", True, True), 0, unicls2.pos("단위", True, True)).ForeColor = Color.Blue
-        fpS.Columns(unicls2.pos("품목코드", True, True), unicls2.pos("단위", True, True)).BackColor = Color.PaleGreen
-        fpS.ColumnHeader.Cells(0, unicls2.pos("대수량", True, True), 0, unicls2.pos("단위2", True, True)).ForeColor = Color.Blue
-        fpS.Columns(unicls2.pos("대수량", True, True), unicls2.pos("단위2", True, True)).BackColor = Color.PaleGreen
+        fpS.ColumnHeader.Cells(0, altd.pos("환산율", True, True), 0, altd.pos("단위", True, True)).ForeColor = Color.Blue
+        fpS.Columns(altd.pos("품목코드", True, True), altd.pos("단위", True, True)).BackColor = Color.PaleGreen
+        fpS.ColumnHeader.Cells(0, altd.pos("대수량", True, True), 0, altd.pos("단위2", True, True)).ForeColor = Color.Blue
+        fpS.Columns(altd.pos("대수량", True, True), altd.pos("단위2", True, True)).BackColor = Color.PaleGreen
         fpS.FrozenColumnCount = 3
         fpS.Columns(0, fpS.ColumnCount - 1).AllowAutoSort = True
 
@@ -276,18 +290,18 @@ Partial Public Class SILSA
 
         If xTEST = False Then
             ' Unless xTEST is set, every column from import to the last one is hidden.
-            fpS.Columns(unicls2.pos("import", True, True), fpS.Columns.Count - 1).Visible = False
+            fpS.Columns(altd.pos("import", True, True), fpS.Columns.Count - 1).Visible = False
         End If
     End Sub
     Private Sub coSTART(ByVal a As Boolean)
         ' When a is True, the 판매단위–환산율 and 대수량–단위2 ranges are unlocked and the grid enters edit
         ' mode; when False, they are locked.
-        fpS.Columns(unicls2.pos("판매단위", True, True), unicls2.pos("환산율", True, True)).Locked = Not a
-        fpS.Columns(unicls2.pos("대수량", True, True), unicls2.pos("단위2", True, True)).Locked = Not a
+        fpS.Columns(altd.pos("판매단위", True, True), altd.pos("환산율", True, True)).Locked = Not a
+        fpS.Columns(altd.pos("대수량", True, True), altd.pos("단위2", True, True)).Locked = Not a
         fp.EditMode = a
     End Sub
     Private Sub Fp대분류_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles Fp대분류.EnterCell
-        If Not Me.is로딩완료 Then
+        If Not Me.bLoadFlag Then
             Exit Sub
         End If
 
@@ -312,15 +326,15 @@ Partial Public Class SILSA
         r = fpS.ActiveRowIndex : c = fpS.ActiveColumnIndex
 
         ' Marks the row as changed. SAVE writes only rows whose import cell is not empty.
-        fpS.Cells(r, unicls2.pos("import", True, True)).Text = "1"
+        fpS.Cells(r, altd.pos("import", True, True)).Text = "1"
 
-        If c = unicls2.pos("실사량", True, True) Then
+        If c = altd.pos("실사량", True, True) Then
             ' Difference is counted minus book stock, formatted with xxPICEA. For example, a count
             ' of 12 against book stock of 15 gives -3.
-            fpS.Cells(r, unicls2.pos("차이량", True, True)).Text = TRA(drVAL(fpS.Cells(r, unicls2.pos("실사량", True, True)).Text, True) - drVAL(fpS.Cells(r, unicls2.pos("전산재고량", True, True)).Text, True), xxPICEA, "", -1, -1)
+            fpS.Cells(r, altd.pos("차이량", True, True)).Text = TRA(drVAL(fpS.Cells(r, altd.pos("실사량", True, True)).Text, True) - drVAL(fpS.Cells(r, altd.pos("전산재고량", True, True)).Text, True), xxPICEA, "", -1, -1)
         End If
         ' Cleared again at the end of SAVE.
-        is자료수정여부 = True
+        alsx = True
     End Sub
     Private Sub fp_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
         fp.EditMode = True
@@ -342,22 +356,22 @@ Partial Public Class SILSA
         r = fpS.ColumnHeader.RowCount - 1
         k = e.ColumnList(0).Column
 
-        If unicls2.spFIELD.GetUpperBound(0) > -1 Then
+        If altd.spFIELD.GetUpperBound(0) > -1 Then
             ' When a defined column with a format is resized, every other defined column with the
             ' same format gets the same width. For example, widening 원산지 also widens 제조사, 공급사,
             ' 결산정보등록 and 예비.
-            If unicls2.spFIELD.GetUpperBound(0) >= k AndAlso unicls2.spFIELD(k, 1) <> "" Then
-                For i = 0 To unicls2.spFIELD.GetUpperBound(0)
+            If altd.spFIELD.GetUpperBound(0) >= k AndAlso altd.spFIELD(k, 1) <> "" Then
+                For i = 0 To altd.spFIELD.GetUpperBound(0)
                     If i <> k Then
-                        If unicls2.spFIELD(k, 1) = unicls2.spFIELD(i, 1) Then
+                        If altd.spFIELD(k, 1) = altd.spFIELD(i, 1) Then
                             fpS.ColumnHeader.Cells(r, i).Column.Width = fpS.ColumnHeader.Cells(r, k).Column.Width
                         End If
                     End If
                 Next i
-            ElseIf k > unicls2.spFIELD.GetUpperBound(0) Then
+            ElseIf k > altd.spFIELD.GetUpperBound(0) Then
                 ' A resized column beyond the defined fields passes its width to all other
                 ' extension columns.
-                For i = unicls2.spFIELD.GetUpperBound(0) + 1 To fpS.ColumnCount - 1
+                For i = altd.spFIELD.GetUpperBound(0) + 1 To fpS.ColumnCount - 1
                     If i <> k Then
                         fpS.ColumnHeader.Cells(r, i).Column.Width = fpS.ColumnHeader.Cells(r, k).Column.Width
                     End If
@@ -383,13 +397,13 @@ Partial Public Class SILSA
         mysql = Conn.CreateCommand
 
         For i = 0 To fpS.RowCount - 1
-            j1 = drVAL(fpS.Cells(i, unicls2.pos("재고월", True, True)).Text, True)
-            j = fpS.Cells(i, unicls2.pos("products_idx", True, True)).Value
-            k = fpS.Cells(i, unicls2.pos("제조번호", True, True)).Text.Trim
-            n = drVAL(fpS.Cells(i, unicls2.pos("실사량", True, True)).Text, True)
-            If Me.fpS.Cells(i, unicls2.pos("import", True, True)).Text <> "" Then
+            j1 = drVAL(fpS.Cells(i, altd.pos("재고월", True, True)).Text, True)
+            j = fpS.Cells(i, altd.pos("products_idx", True, True)).Value
+            k = fpS.Cells(i, altd.pos("제조번호", True, True)).Text.Trim
+            n = drVAL(fpS.Cells(i, altd.pos("실사량", True, True)).Text, True)
+            If Me.fpS.Cells(i, altd.pos("import", True, True)).Text <> "" Then
                 '*********
-                If nF_지점 = 1 Then
+                If alsz = 1 Then
                     ' Head office counts go to jago, keyed by the row's products_idx.
                     mysql.CommandText = "update jago set 본사실사량 = " & n & " where 재고번호 = " & j
                 Else
@@ -421,7 +435,7 @@ Partial Public Class SILSA
         ' The save is logged under the selected category name, and the grid is then cleared and
         ' relocked.
         Call F작업로그기록(Conn, Me.lb대분류명.Text, "에 대해서", False, "", 0, "실사자료저장")
-        Conn.Close() : is자료수정여부 = False
+        Conn.Close() : alsx = False
         Call coFORM()
     End Sub
 End Class

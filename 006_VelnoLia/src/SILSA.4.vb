@@ -10,7 +10,7 @@ Partial Public Class SILSA
 #End Region
 
     ''' <summary>
-    ''' When True, F자료저장 calls altv; otherwise saving does nothing.
+    ''' When True, F자료저장 calls SAVE; otherwise saving does nothing.
     ''' </summary>
     Private alsx As Boolean
     ''' <summary>
@@ -195,10 +195,10 @@ Partial Public Class SILSA
     End Sub
 
     ''' <summary>
-    ''' Saving only happens when alsx is set, and the result is always True.
+    ''' Saving (SAVE) only happens when alsx is set, and the result is always True.
     ''' </summary>
     Public Function F자료저장(Optional is단가모드 As Boolean = False) As Boolean
-        If alsx Then altv() '지점실사에서만
+        If alsx Then SAVE() '지점실사에서만
         Return True
     End Function
     ''' <summary>

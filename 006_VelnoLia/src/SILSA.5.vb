@@ -22,11 +22,6 @@ Partial Public Class SILSA
     ''' and the item and sales views then refuse to open.
     ''' </summary>
     Dim n수정중행 As Integer
-    ''' <summary>
-    ''' Maps a field name such as "Fjan.NDBIDX" to its column in fpS, so every cell read here goes
-    ''' through pos instead of fixed column numbers.
-    ''' </summary>
-    Dim objfpU As fp유틸
 
     ''' <summary>
     ''' nCase is logged and decides whether slip lines are inserted ("전표발행"). Returns False if the
@@ -66,8 +61,8 @@ Partial Public Class SILSA
             For i = 0 To fpS.RowCount - 1
                 ' nHH holds the row key NDBIDX here, so each update targets exactly one ledger
                 ' row.
-                nHH = util.drVAL(fpS.Cells(i, objfpU.pos("Fjan.NDBIDX", True, True)).Text, True)
-                dSILSA = util.drVAL(fpS.Cells(i, objfpU.pos("Fjan.NQTRECP", True, True)).Text, True)
+                nHH = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NDBIDX", True, True)).Text, True)
+                dSILSA = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NQTRECP", True, True)).Text, True)
                 cmd.Parameters("@QT").Value = dSILSA
                 cmd.CommandText = "update " & sTableNM & " set NQTRECP= @QT where NDBIDX=" & nHH
                 ' The first failing row ends the loop and returns False; rows updated before it
@@ -124,12 +119,12 @@ Partial Public Class SILSA
             cmd.Parameters.Add("@NVAT", OleDbType.VarChar, 255)
             cmd.Parameters.Add("@NCODEB", OleDbType.Integer)
             For i = 0 To fpS.RowCount - 1
-                nDBIDX = util.drVAL(fpS.Cells(i, objfpU.pos("Fjan.NDBIDX", True, True)).Text, True)
-                dSILSA = util.drVAL(fpS.Cells(i, objfpU.pos("Fjan.NQTRECP", True, True)).Text, True)
-                dOLDCHA = util.drVAL(fpS.Cells(i, objfpU.pos("Fjan.NQTTTOT", True, True)).Text, True)   ' 원장 기존 차변 총수량
+                nDBIDX = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NDBIDX", True, True)).Text, True)
+                dSILSA = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NQTRECP", True, True)).Text, True)
+                dOLDCHA = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NQTTTOT", True, True)).Text, True)   ' 원장 기존 차변 총수량
                 ' dCHAQT comes from the NPRICEB column and is written as MQTSEL and used as the
                 ' multiplier for NSILAV.
-                dCHAQT = util.drVAL(fpS.Cells(i, objfpU.pos("Fjan.NPRICEB", True, True)).Text, True)
+                dCHAQT = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NPRICEB", True, True)).Text, True)
                 cmd.Parameters("@HH").Value = nSeq
                 cmd.Parameters("@GB1").Value = 0
                 cmd.Parameters("@TRDT").Value = util.DTOC(dt1.Value, False, 0)
@@ -303,7 +298,7 @@ Partial Public Class SILSA
         If fpS.RowCount = 0 Then Exit Sub
         Dim ACT As Integer
         ACT = fpS.ActiveRowIndex
-        n수정중행 = fpS.Cells(ACT, objfpU.pos("Fjan.NCODEB", True, True)).Value
+        n수정중행 = fpS.Cells(ACT, altd.pos("Fjan.NCODEB", True, True)).Value
         If n수정중행 = 0 Then
             MsgBox("선택된 자료에서는 실행하실 수 없습니다.")
             Exit Sub
@@ -320,7 +315,7 @@ Partial Public Class SILSA
         If fpS.RowCount = 0 Then Exit Sub
         Dim ROW As Integer
         ROW = e.Row
-        n수정중행 = fpS.Cells(ROW, objfpU.pos("Fjan.NCODEB", True, True)).Value
+        n수정중행 = fpS.Cells(ROW, altd.pos("Fjan.NCODEB", True, True)).Value
         If e.Button = MouseButtons.Right Then
             fpS.SetActiveCell(ROW, 0)
             fpS.AddSelection(ROW, 0, 1, 1)
@@ -338,7 +333,7 @@ Partial Public Class SILSA
             n수정중행 = 0
             Exit Sub
         End If
-        n수정중행 = fpS.Cells(ACT, objfpU.pos("Fjan.NCODEB", True, True)).Value
+        n수정중행 = fpS.Cells(ACT, altd.pos("Fjan.NCODEB", True, True)).Value
     End Sub
 
     ''' <summary>

@@ -121,7 +121,7 @@ Partial Public Class SILSA
 
     '새로 생성한 객체 FP 유틸 객체..
     Private FP유틸 As fp유틸
-    Private FP유틸Ex As fp유틸
+    Private unicls1 As fp유틸
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -269,7 +269,7 @@ Partial Public Class SMS_kt
             Exit Sub
         End If
         m_strAgent = " FromNum IN "
-        Call 거래처검색(m_nFPrevPartner)
+        Call F최근거래처표시(m_nFPrevPartner)
         ' A right click also makes the clicked row active and selected, so it stays highlighted
         ' when another control takes the focus.
         If e.Button = Windows.Forms.MouseButtons.Right Then

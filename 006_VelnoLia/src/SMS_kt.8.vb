@@ -164,9 +164,9 @@ Partial Public Class SMS_kt
             o.ShowDialog()
             If o.DialogResult = Windows.Forms.DialogResult.OK Then
                 o.F입력완료()
-                ' On OK the entry is finalized and the call list is reloaded for this customer, so
+                ' On OK the entry is finalized and the whole call list is reloaded, so
                 ' the new name shows against the call.
-                CID읽기DB(nCustKey)
+                CID읽기DB()
             Else
                 '취소로 돌아간경우
                 Dim y1 As New OleDbConnection(config.ConnStr)
@@ -348,7 +348,7 @@ Partial Public Class SMS_kt
     ''' <summary>
     ''' Turns all the messaging inputs on or off as a single group.
     ''' </summary>
-    Private Sub SMS컨트롤OnOff(ByVal isOn As Boolean)
+    Private Sub ambz(ByVal isOn As Boolean)
         tb전달내용.Enabled = isOn
         bt다시쓰기.Enabled = isOn
         bt1건미리보기.Enabled = isOn

@@ -12,11 +12,6 @@ Partial Public Class SMS_kt
 
 #Region "KT관련함수"
 #Region "발신콜백설정"
-    Public Overridable ReadOnly Property g_pKTPhone() As KTPHONEMANAGERLib.KTPhoneManager
-        Get
-            Return Me.KTPhone
-        End Get
-    End Property
 
 #End Region
 #End Region
@@ -27,7 +22,7 @@ Partial Public Class SMS_kt
     ''' 폼닫기
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Frm_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' strDEF is reused for two config strings: first the column-width and option record, then
         ' the form-size record.
         Dim strDEF As String
@@ -122,7 +117,7 @@ Partial Public Class SMS_kt
 
     End Sub
 
-    Private Sub Frm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Dim j As Integer
 
@@ -173,9 +168,9 @@ Partial Public Class SMS_kt
 
         FpItem.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
 
-        fpu = New fp유틸(Fp최근거래)
+        alyo = New fp유틸(Fp최근거래)
 
-        With fpu
+        With alyo
             ' The column definitions and extended columns are filled in before fp정의 is called on
             ' the Fp최근거래 wrapper.
             .spFIELD = New String(,) {{"거래일", "", ""}, _

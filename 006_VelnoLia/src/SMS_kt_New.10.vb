@@ -25,7 +25,7 @@ Partial Public Class SMS_kt_New
 
             ' A result of 2 reruns the form's Load handler with a fresh EventArgs.
             If e.nResult = 2 Then
-                Call SMS_kt_New_Load(sender, New System.EventArgs)
+                Call 폼로드시(sender, New System.EventArgs)
             End If
         End If
         ' Mirrors the branch above, so for example nResult 2 leaves bConnect False.

@@ -4,7 +4,7 @@ Imports FarPoint.Win.Spread.Model
 Partial Public Class SMS_kt_New
  Inherits System.Windows.Forms.Form
 
-    Private Sub 폼종료시(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub 폼종료시(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         WindowState = FormWindowState.Normal
 
         Noti_CID.Visible = False
@@ -67,7 +67,7 @@ Partial Public Class SMS_kt_New
         End If
     End Sub
 
-    Private Sub 폼로드시(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 폼로드시(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '폼 초기화
         Dim iT As Integer
@@ -120,8 +120,8 @@ Partial Public Class SMS_kt_New
         FpItem.ScrollBarTrackPolicy = ScrollBarTrackPolicy.Both
 
         ' 유틀리지 정의 FP내역에 대한 접근/정렬/디스플레이변환등 
-        fp = New fp유틸(Fp최근거래)
-        With fp
+        amgf = New fp유틸(Fp최근거래)
+        With amgf
             ' Eleven field rows for Fp최근거래: phone and name, seven QTY rows (the last four take
             ' picture formats from CONFIG), then QSN and SUB; spEXTEND gives the TEL and QSN kinds
             ' their suffixes before fp정의 applies the layout.
@@ -159,7 +159,7 @@ Partial Public Class SMS_kt_New
         '화면속성준비           
         Fp최근거래S.RowHeaderVisible = False
 
-        CIDOffset(False)
+        zz이버튼수정(False)
         CIDOnOff(False)
         ' The tabs start disabled; the close handler only asks about drafts while TabControl1 is
         ' enabled.

@@ -11,7 +11,7 @@ Partial Public Class SMS_kt_New
     Dim sLOGPOT As String
     ''' <summary>
     ''' Taken from column 4 of the clicked row; 0 means no customer is linked, and the click handler
-    ''' then clears the customer panel instead of calling CallerLookup.
+    ''' then clears the customer panel instead of calling amim.
     ''' </summary>
     Dim nSMSH_CUSTH As Integer
     Dim sMOBILE_TEL_1 As String
@@ -244,9 +244,9 @@ Partial Public Class SMS_kt_New
 
             Exit Sub
         End If
-        ' NowDSPL marks the lookup as click-driven for the duration of CallerLookup.
+        ' NowDSPL marks the lookup as click-driven for the duration of amim.
         NowDSPL = "번호클릭업체1"
-        CallerLookup(nSMSH_CUSTH)
+        amim(nSMSH_CUSTH)
         ' A right-click also makes column 0 of that row the active, selected cell, after the
         ' lookup has run.
         If e.Button = MouseButtons.Right Then

@@ -625,7 +625,7 @@ Handles cb등록전화.SelectedIndexChanged
             End If
             AddUserMsg("로그인..전화번호 등록됨")
             ' Passes the 전화선택 button as the sender, with empty event arguments.
-            amig(bt전화선택, New System.EventArgs)
+            bt전화선택_Click(bt전화선택, New System.EventArgs)
         End If
 
         Return

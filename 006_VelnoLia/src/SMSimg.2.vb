@@ -47,14 +47,14 @@ Partial Public Class SMSimg
     Dim FP외상매출 As SMS발송내역
     Dim m일괄발송목록보기 As Boolean
 
-    Private Sub SMSimg_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub SMSimg_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         WindowState = System.Windows.Forms.FormWindowState.Normal
     End Sub
     ''' <summary>
     ''' Saves the list, grid, column widths, window position and message text in that order, writing
     ''' each setting only when it differs from what Load read.
     ''' </summary>
-    Private Sub SMSimg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub SMSimg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim I As Integer
         Dim dir As String
         Dim dir1 As String
@@ -114,7 +114,7 @@ Partial Public Class SMSimg
 
         cfg("SMS전달내용", AddStr)
     End Sub
-    Private Sub SMSimg_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SMSimg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m일괄발송목록보기 Then
             ck일괄발송목록.CheckState = CheckState.Checked
         End If

@@ -6,6 +6,7 @@ Partial Public Class SMSimg
     ''' table.
     ''' </summary>
     Dim aSERVER아이디 As String
+    Private Const ms_CRLF As String = vbCrLf  '줄바꿈: 메시지 길이에서 제외
     ''' <summary>
     ''' Gates the login timer and the message-list selection handler; until it is True both return
     ''' at once.

@@ -10,6 +10,9 @@ Imports FarPoint.Win.Spread
 
 Partial Public Class SMSimg
     Inherits System.Windows.Forms.Form
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     ''' <summary>
     ''' Container for components that need disposing along with the form; Dispose below releases it

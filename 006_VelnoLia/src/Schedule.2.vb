@@ -1,5 +1,6 @@
 Imports VelnoLia.util
 Imports VelnoLia.util_Farpoint
+Imports FarPoint.Win.Spread
 
 Partial Public Class Schedule
     Inherits System.Windows.Forms.Form
@@ -58,11 +59,11 @@ Partial Public Class Schedule
     Private r1컬러 As Color
 #End Region
 
-    Private Sub Schedule_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Schedule_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Dispose()
     End Sub
 
-    Private Sub Schedule_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Schedule_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restoring the normal state first makes Height, Width, Top and Left give the normal
         ' bounds instead of the maximized ones.
         Me.WindowState = FormWindowState.Normal
@@ -84,7 +85,7 @@ Partial Public Class Schedule
         If a폼설정값 <> f설정값 Then Call cfg(a폼설정, f설정값)
     End Sub
 
-    Private Sub Schedule_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Schedule_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If cfg숫자(CS_설정, "", "") = 1 Then
             ckID별.Visible = False
         End If
@@ -300,7 +301,7 @@ Partial Public Class Schedule
         '
     End Sub
 
-    Private Sub Schedule_Activated(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Schedule_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
     End Sub
 
     Private Sub F화면크기조정()

@@ -6,15 +6,15 @@ Partial Public Class Schedule
     ''' <summary>
     ''' Rebuilds four grids in a fixed order: the day grid for dt1.Value, then the recurring grid,
     ''' then the month grid, then the week grid. All of them read from one OleDb connection, which
-    ''' is handed to aktf before the first query. The day grid uses only dt1.Value. The month and
+    ''' is handed to F기간내역취득 before the first query. The day grid uses only dt1.Value. The month and
     ''' week grids take their dates from akqk (six rows by seven columns) and akql (one date per
     ''' FpWeekS row, whose first and last entries bound the task queries), and their extra entries
-    ''' from the rows already held in akqd, akqe and akqf. The locals dtSchedule and dtSchedule반복
+    ''' from the rows already held in DTA, DTA2 and DTA3. The locals dtSchedule and dtSchedule반복
     ''' are refilled with different tables as the method moves on, so each step must run after the
     ''' fill it depends on. The optional argument, when zero or more, is the FpDayS row to select in
     ''' place of the default.
     ''' </summary>
-    Private Sub aktg(Optional ByVal a As Integer = -1)
+    Private Sub F화면설정맨뒤(Optional ByVal a As Integer = -1)
         Dim tArr1 As ArrayList
         Dim tArr2 As ArrayList
         Dim tArr3 As ArrayList
@@ -61,7 +61,7 @@ Partial Public Class Schedule
 
         Dim strsql As String = ""
 
-        Call aktf(Conn)
+        Call F기간내역취득(Conn)
 
         Dim str20 As String
         Dim ArrData As ArrayList
@@ -522,14 +522,14 @@ Partial Public Class Schedule
 
                     str20 = ""
 
-                    ' Each akqd row due on the cell date with WRE13 other than 1 adds one line. It
+                    ' Each DTA row due on the cell date with WRE13 other than 1 adds one line. It
                     ' starts with '∮' and code 6 when WRE3 is 1, or '→' and code 7 otherwise, then
                     ' the WRE21 amount formatted by TRG, WRE6, WRE5 in parentheses, and WRE9.
-                    akqd.DefaultView.RowFilter = "REE11 = '" & str10 & "'" & " AND WRE13 <> 1"
+                    DTA.DefaultView.RowFilter = "REE11 = '" & str10 & "'" & " AND WRE13 <> 1"
 
-                    For ii = 0 To akqd.DefaultView.Count - 1
+                    For ii = 0 To DTA.DefaultView.Count - 1
 
-                        Dim crow As DataRowView = akqd.DefaultView(ii)
+                        Dim crow As DataRowView = DTA.DefaultView(ii)
 
                         If crow("WRE3") = 1 Then
                             str20 = "∮"
@@ -568,14 +568,14 @@ Partial Public Class Schedule
                     ArrAmt = New ArrayList
 
                     '주문 마스터 검색으로
-                    akqe.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
+                    DTA2.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
 
-                    ' akqe rows are matched on the cell date from its third character on and
+                    ' DTA2 rows are matched on the cell date from its third character on and
                     ' grouped by TRK2. The first row of a group stores its label; later rows only
                     ' add to that group's totals.
-                    For ii = 0 To akqe.DefaultView.Count - 1
+                    For ii = 0 To DTA2.DefaultView.Count - 1
 
-                        Dim crow As DataRowView = akqe.DefaultView(ii)
+                        Dim crow As DataRowView = DTA2.DefaultView(ii)
 
                         str40 = NullToStr(crow("TRK2")) '판매번호
 
@@ -616,19 +616,19 @@ Partial Public Class Schedule
 
                     '수금
                     ArrData = New ArrayList
-                    ' The lists are emptied again, so groups built from akqf never join an order
+                    ' The lists are emptied again, so groups built from DTA3 never join an order
                     ' group even when a GUP2 equals a TRK2.
                     Can_no_array = New ArrayList
                     ArrQty = New ArrayList
                     ArrAmt = New ArrayList
 
                     '외상금 검색으로
-                    akqf.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
+                    DTA3.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
 
                     ' Grouped the same way, by GUP2, summing GUP6 and GUP11 * GUP13.
-                    For ii = 0 To akqf.DefaultView.Count - 1
+                    For ii = 0 To DTA3.DefaultView.Count - 1
 
-                        Dim crow As DataRowView = akqf.DefaultView(ii)
+                        Dim crow As DataRowView = DTA3.DefaultView(ii)
 
                         str40 = NullToStr(crow("GUP2")) '판매번호
 
@@ -748,11 +748,11 @@ Partial Public Class Schedule
 
                 str50 = ""
 
-                akqd.DefaultView.RowFilter = "REE11 = '" & str10 & "'" & " AND WRE13 <> 1"
+                DTA.DefaultView.RowFilter = "REE11 = '" & str10 & "'" & " AND WRE13 <> 1"
 
-                For ii = 0 To akqd.DefaultView.Count - 1
+                For ii = 0 To DTA.DefaultView.Count - 1
 
-                    Dim crow As DataRowView = akqd.DefaultView(ii)
+                    Dim crow As DataRowView = DTA.DefaultView(ii)
 
                     If crow("WRE3") = 1 Then
                         str50 = "∮"
@@ -792,11 +792,11 @@ Partial Public Class Schedule
                 ArrAmt2 = New ArrayList
 
                 '주문 마스터 검색으로
-                akqe.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
+                DTA2.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
 
-                For ii = 0 To akqe.DefaultView.Count - 1
+                For ii = 0 To DTA2.DefaultView.Count - 1
 
-                    Dim crow As DataRowView = akqe.DefaultView(ii)
+                    Dim crow As DataRowView = DTA2.DefaultView(ii)
 
                     str70 = NullToStr(crow("TRK2")) '판매번호
 
@@ -838,11 +838,11 @@ Partial Public Class Schedule
                 ArrAmt2 = New ArrayList
 
                 '외상금 검색으로
-                akqf.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
+                DTA3.DefaultView.RowFilter = "KEY1 = '" & SUBS(str10, 3, 10000000) & "'"
 
-                For ii = 0 To akqf.DefaultView.Count - 1
+                For ii = 0 To DTA3.DefaultView.Count - 1
 
-                    Dim crow As DataRowView = akqf.DefaultView(ii)
+                    Dim crow As DataRowView = DTA3.DefaultView(ii)
 
                     str70 = NullToStr(crow("GUP2")) '판매번호
 

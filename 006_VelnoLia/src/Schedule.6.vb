@@ -28,8 +28,8 @@ Partial Public Class Schedule
     Dim xService As CSchedule
 
     Private Sub bt폰트추가_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Call F폰트선택()
-        Call bt추가_Click(sender, e)
+        Call 폰트_Click(sender, e)
+        Call btn추가_Click(sender, e)
     End Sub
 
     Private Sub bt수정_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt수정.Click
@@ -62,7 +62,7 @@ Partial Public Class Schedule
         If FpDayS.RowCount = 0 Then Exit Sub
 
         tb비고.Text = FpDayS.Cells(iRow, iCol_제목).Text
-        tb비고.Font = Change폰트(FpDayS.Cells(iRow, iCol_배경2).Text)
+        tb비고.Font = getFont(FpDayS.Cells(iRow, iCol_배경2).Text)
 
         시간 = SUBS(FpDayS.Cells(iRow, iCol_시간).Text, 1, 2)
         Dim 시작분 As Integer
@@ -135,7 +135,7 @@ Partial Public Class Schedule
         bt새로고침.Visible = ckID별.Checked = False And TabControl1.SelectedIndex < 3
 
         If bl_Tab6 = False Then Exit Sub
-        Call aa화면새로(-1)
+        Call F화면설정맨뒤(-1)
     End Sub
 
     Private Sub bt저장_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt저장.Click
@@ -222,7 +222,7 @@ Partial Public Class Schedule
 
         TabControl1.SelectedIndex = 3
 
-        Call aa화면새로(-1)
+        Call F화면설정맨뒤(-1)
     End Sub
 
     Private Sub bt종료_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt종료.Click
@@ -301,7 +301,7 @@ Partial Public Class Schedule
 
     Private Sub bt새로고침_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt새로고침.Click
         xService.F기념일(True)
-        Call aa화면새로(-1)
+        Call F화면설정맨뒤(-1)
     End Sub
 
     Private Sub bt오늘_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt오늘.Click
@@ -309,7 +309,7 @@ Partial Public Class Schedule
     End Sub
 
     Private Sub bt폰트_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call F폰트선택()
+        Call 폰트_Click(sender, e)
     End Sub
 
     Private Sub bt인쇄_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt인쇄.Click
@@ -399,7 +399,7 @@ Partial Public Class Schedule
 
         If bl_Tab6 = False Then Exit Sub
         Call F글자폰트변경()
-        Call aa화면새로(-1)
+        Call F화면설정맨뒤(-1)
     End Sub
 
     Private Sub tm_5sec_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tm_5sec.Tick

@@ -197,7 +197,7 @@ Partial Public Class Schedule
     ''' <summary>
     ''' Fills a기간날짜 with one formatted date per day, starting at dt기간1. For example, a day
     ''' difference of 3 gives start, start+1 and start+2. When the difference is zero or negative,
-    ''' the array keeps its earlier contents. 달력출력(-1) runs in either case.
+    ''' the array keeps its earlier contents. F화면설정맨뒤(-1) runs in either case.
     ''' </summary>
     Private Sub 달력생성(ByVal a As Object, ByVal b As System.EventArgs)
         Dim IX As Integer, N기간 As Integer, 시작일 As Date
@@ -218,7 +218,7 @@ Partial Public Class Schedule
             Next
         End If
 
-        달력출력(-1)
+        F화면설정맨뒤(-1)
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
@@ -318,7 +318,7 @@ ByVal a As Object, ByVal b As System.EventArgs) Handles cb반복주기.SelectedI
             tm_500ms.Stop()
 
             TabControl1.SelectedIndex = 3
-            추가_Click(a, b)
+            btn추가_Click(a, b)
 
             tb비고.Text = config.x직원기록창_일정관리연동
 

@@ -39,7 +39,7 @@ Partial Public Class SetupASP
     ''' <summary>
     ''' Aborts any running worker thread before the form goes away.
     ''' </summary>
-    Private Sub SetupASP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub SetupASP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Not Thread Is Nothing Then Thread.Abort()
     End Sub
 
@@ -48,7 +48,7 @@ Partial Public Class SetupASP
     ''' the unzip functions build zip paths from it. At the end, panels are moved onto one another's
     ''' positions.
     ''' </summary>
-    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         is64bit()
 
@@ -279,7 +279,7 @@ Partial Public Class SetupASP
     ''' KEY.lock exists and FAT returns the expected value for it. Finally it deletes KEY1.lock and
     ''' KEY2.lock if they are present.
     ''' </summary>
-    Public Sub F키락읽기()
+    Public Sub allg()
 
         If System.IO.File.Exists(Application.StartupPath + "\LormeLia.config") Then
             System.IO.File.Copy(Application.StartupPath + "\LormeLia.config", Application.StartupPath + "\LormeLia(원본).config", True)

@@ -294,7 +294,7 @@ Partial Public Class SetupASP
                     allp()
 
                     ' allq runs on its own thread after allo and allp. Exit Sub means this path
-                    ' skips alln and the cursor reset below, so the wait cursor stays.
+                    ' skips F설치결과 and the cursor reset below, so the wait cursor stays.
                     alkl = New Threading.Thread(AddressOf allq)
                     alkl.Start()
                     ' The tmBar timer is started with a 300 ms interval.
@@ -305,9 +305,9 @@ Partial Public Class SetupASP
             End If
 
             '설치 완료후 처리
-            alln()
+            F설치결과()
 
-            ' alln has just run the after-install steps; this line restores the cursor on every
+            ' F설치결과 has just run the after-install steps; this line restores the cursor on every
             ' path except the SQL Server thread path.
             Me.Cursor = Cursors.Arrow
         End If

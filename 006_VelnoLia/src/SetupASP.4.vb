@@ -84,7 +84,7 @@ Partial Public Class SetupASP
         Me.Close()
     End Sub
 
-    Private Sub 설치파일읽기()
+    Private Sub allo()
         Dim his As Integer
         Dim oConn As OleDbConnection = New OleDbConnection(strMDB원본연결)
         oConn.Open()
@@ -129,7 +129,7 @@ Partial Public Class SetupASP
         Next
     End Sub
 
-    Private Sub 데이타베이스한글깔끔생성()
+    Private Sub allp()
         Dim oCmd As OleDbCommand
         Dim oConnMDB As OleDbConnection = New OleDbConnection(strMDB연결)
         Dim 테이블 As String
@@ -162,7 +162,7 @@ Partial Public Class SetupASP
         oConnMDB.Close()
     End Sub
 
-    Private Sub 데이타베이스생성()
+    Private Sub allq()
         Dim oDat As OleDbDataAdapter
         Dim oTable As DataTable = Nothing
         Dim cnt As Integer

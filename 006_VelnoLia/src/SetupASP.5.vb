@@ -17,7 +17,7 @@ Partial Public Class SetupASP
     ''' F서버테스트, BeTable and Table알트DB all open connections from ConnStr, and the login test calls
     ''' config_MDB경로확인 before building its connection. cfg creates one shared ini object from the
     ''' install-folder text box and reuses it. CPU tries MacAddress2008 first and falls back to
-    ''' IPAddress when that throws. While 프로그래스Enable has locked the inputs, tmBar copies n프로그래스값
+    ''' IPAddress when that throws. While allz has locked the inputs, tmBar copies n프로그래스값
     ''' into pbarSUB.
     ''' </summary>
     Dim c접속정보 As String
@@ -109,7 +109,7 @@ Partial Public Class SetupASP
     ''' start-button panel. a = True reverses all of this, so callers must pair the two calls around
     ''' long work.
     ''' </summary>
-    Private Sub 프로그래스Enable(ByVal a As Boolean)
+    Private Sub allz(ByVal a As Boolean)
         ck개인용.Enabled = a
         gb제품선택.Enabled = a
         gb제품번호.Enabled = a
@@ -506,7 +506,7 @@ Partial Public Class SetupASP
         End If
     End Sub
     '
-    Private Sub 이미지파일설정()
+    Private Sub allr()
     End Sub
     '
     Private Sub btHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -10,7 +10,7 @@ Partial Public Class TGPR
     ''' pass through three stages: they are copied into parallel arrays, where rows with the
     ''' same key may be summed; then kept rows go into arr1, with a matching sort key in arr2;
     ''' then, in sorted order, they are written into numbered line slots (행1, 행2 …), and a new
-    ''' sheet row starts through anrh whenever the slot count passes 페이지줄수. One OleDb connection
+    ''' sheet row starts through AddSlipRow whenever the slot count passes 페이지줄수. One OleDb connection
     ''' is opened after the optional options dialog and used for every item lookup. It is closed
     ''' before the fax checks, which can still return False without printing. Running sums are
     ''' built up during the slot loop and copied onto every page at the end: 총수량, 매출할인총금액, and
@@ -144,7 +144,7 @@ Partial Public Class TGPR
         End If
         Dim eSheet01 As Boolean
         Me.Cursor = Cursors.WaitCursor
-        anrf()
+        FORM_거래명세표_판매_DEFINE()
         cn = New OleDbConnection(ConnStr)
         cn.Open()
         eSheet01 = False
@@ -191,7 +191,7 @@ Partial Public Class TGPR
         If InWorkKind = 26 AndAlso mCust > 0 Then
             anqx = GuraeReadFast(cn, "사업자번호", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "상호", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "사업장소재지", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "대표자성명", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "업종", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "업태", mCust, False, False) & vbCrLf
         End If
-        s공통 = anrg(cn)
+        s공통 = GetSupplierCaption(cn)
         ' The sheet is emptied before filling. anqy is recreated so that it holds only this
         ' run's tax and discount lines.
         FpsDB.RowCount = 0
@@ -497,7 +497,7 @@ Partial Public Class TGPR
                 ' A new sheet row is started when the slot passes the page size, and also when
                 ' the sheet has no row yet, so the first visible entry always opens page one.
                 If i묶음 > 페이지줄수 Or FpsDB.RowCount = 0 Then
-                    anrh(페이지수, i행, i묶음, cn, 코드, 대분류코드, 거래구분, 순서, s공통)
+                    AddSlipRow(페이지수, i행, i묶음, cn, 코드, 대분류코드, 거래구분, 순서, s공통)
                 End If
                 ' A marked tax or discount line shows its code text, the 대분류 name of 거래구분 when
                 ' it is positive, and the 범위. The item text follows, starting after the same
@@ -552,7 +552,7 @@ Partial Public Class TGPR
                             소계부가세 = 0
                             i묶음 = i묶음 + 1
                             If i묶음 > 페이지줄수 Then
-                                anrh(페이지수, i행, i묶음, cn, 코드, 대분류코드, 거래구분, 순서, s공통)
+                                AddSlipRow(페이지수, i행, i묶음, cn, 코드, 대분류코드, 거래구분, 순서, s공통)
                             End If
                             전적요 = 적요
                         End If
@@ -632,7 +632,7 @@ Partial Public Class TGPR
         If 출력순서 = 6 Then
             i묶음 = i묶음 + 1
             If i묶음 > 페이지줄수 Then
-                anrh(페이지수, i행, i묶음, cn, 코드, 대분류코드, 거래구분, 순서, s공통)
+                AddSlipRow(페이지수, i행, i묶음, cn, 코드, 대분류코드, 거래구분, 순서, s공통)
             End If
             FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 전적요
             FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = TRA(소계수량, xxPICEA, , -1, -1)
@@ -680,9 +680,9 @@ Partial Public Class TGPR
             Next
         End If
 
-        ' anri receives the statement total only when cfgGPAGESOGE is above 0.
+        ' ApplyPageTotals receives the statement total only when cfgGPAGESOGE is above 0.
         If cfgGPAGESOGE > 0 Then
-            anri(총합계금액)
+            ApplyPageTotals(총합계금액)
         End If
         ' A deposit voucher, or a run that put nothing on the sheet, goes through anrj with
         ' the page count.

@@ -94,24 +94,23 @@ Partial Public Class TGPR
     Public lb부가세값, lb잔액값, lb전잔액값, lb입금액값, lb출고액값 As String
     Public RSUMEXEA As Decimal, p거래처공급률, p거래처판매율 As Decimal
     ''' <summary>
-    ''' Both arrays are filled only by FORM_거래명세표_판매_DEFINE: hfixArr holds the item columns and
-    ''' vfixArr holds the date/signature entries.
+    ''' Both arrays are filled only by FORM_거래명세표_판매_DEFINE: anqv (TGPR1) holds the item columns and
+    ''' anqw holds the date/signature entries.
     ''' </summary>
-    Dim hfixArr(,) As Object, vfixArr(,) As Object
-    Dim E6MEMO As String = ""
-    Dim E6매입매출 As System.Collections.ArrayList
-    Dim E6MEMOCHK As Boolean = False
-    Dim xxTYPE As String = "", xxFIELD As fp유틸, xxNAME As String = "", xxPICCHK As Boolean = True
+    Dim anqw(,) As Object
+    Dim anqx As String = ""
+    Dim anqz As Boolean = False
+    Dim anra As String = "", anrc As String = "", anrd As Boolean = True
     ''' <summary>
     ''' Builds the field helper over FpDB, registers the named fields and the numbered line fields,
-    ''' and then rebuilds hfixArr from the item-column layout and vfixArr from the date/signature
+    ''' and then rebuilds anqv from the item-column layout and anqw from the date/signature
     ''' layout, both read from the configuration with built-in defaults. A fresh fp유틸 replaces
-    ''' xxFIELD on every call, so earlier field definitions are never reused.
+    ''' anrb on every call, so earlier field definitions are never reused.
     ''' </summary>
     Private Sub FORM_거래명세표_판매_DEFINE()
-        xxFIELD = New fp유틸(Me.FpDB)
+        anrb = New fp유틸(Me.FpDB)
 
-        With xxFIELD
+        With anrb
             '아래 순서대로 ABC순서로 지정해야 한다.
             .spFIELD = {
                {"SALE상단1", "", ""}, {"SALE상단2", "", ""}, {"SALE상단3", "", ""}, {"SALE상단4", "", ""}, {"SALE상단5", "", ""}, {"SALE상단6", "", ""}, {"SALE상단7", "", ""}, {"SALE상단8", "", ""}, {"SALE상단9", "", ""}, {"SALE상단0", "", ""},
@@ -163,12 +162,12 @@ Partial Public Class TGPR
             If config.MAINWORK = "냉장고" Or util.drVAL(util.SUBS(sData, 1, 2), True) = 0 Then sData = fixArr(0, 0)
 
             iCNT = Val(util.SUBS(sData, 1, 2))
-            ' If the check fails, the method returns before hfixArr is reset, so hfixArr and
-            ' vfixArr keep whatever they held before.
+            ' If the check fails, the method returns before anqv is reset, so anqv and
+            ' anqw keep whatever they held before.
             If FreeFormUtil.CHK_FORM(iCNT, fixArr.GetUpperBound(0), sData, "") = False Then Exit Sub
             Dim al As String
 
-            hfixArr = New String(-1, -1) {}
+            anqv = New String(-1, -1) {}
             For I = 1 To iCNT
                 ' Each entry takes four characters after the two-character count: a two-digit
                 ' column number, then a two-digit width. For I = 1 the offsets are 3 and 5, and
@@ -185,7 +184,7 @@ Partial Public Class TGPR
                 If t(al_col - 1) <> "" Then al = t(al_col - 1) Else al = ""
                 ' Each row is taken from the fixArr row given by the column number: its columns 1
                 ' and 4, the width and the title. Row 0 of fixArr holds the default layout string.
-                util.arrObjADD(hfixArr, {fixArr(al_col, 1),
+                util.arrObjADD(anqv, {fixArr(al_col, 1),
                                          al_w,
                                          fixArr(al_col, 4),
                                          al})
@@ -205,11 +204,11 @@ Partial Public Class TGPR
 
             ' Date/signature rows keep only the fixArr column 1 value and the width. No title is
             ' attached.
-            vfixArr = New String(-1, -1) {}
+            anqw = New String(-1, -1) {}
             For I = 1 To iCNT
                 Dim al_col As Integer = Val(util.SUBS(sData, (4 * I) - 1, 2))
                 Dim al_w As Integer = Val(util.SUBS(sData, (4 * I) + 1, 2))
-                util.arrObjADD(vfixArr, {fixArr(al_col, 1),
+                util.arrObjADD(anqw, {fixArr(al_col, 1),
                                          al_w})
             Next
         End With

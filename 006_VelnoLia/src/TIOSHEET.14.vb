@@ -94,7 +94,7 @@ Partial Public Class TIOSHEET
                 Exit Sub
             End If
 
-            Call VF_KCOD_GOTO(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351112), True, True))
+            Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351112), True, True))
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Partial Public Class TIOSHEET
                 If iCode = 0 Then
                     ' A row with code 0 gets no conversion; the cursor is moved and nothing is
                     ' written.
-                    Call VF_KCOD_GOTO(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351164), True, True))
+                    Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351164), True, True))
                     Exit Sub
                 ElseIf iCode = 96 Then
                     ' Code 96 treats the typed figure as an amount, formats it with xxPICVAT into
@@ -130,7 +130,7 @@ Partial Public Class TIOSHEET
                     fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351172), True, True)).Text = _
                         TRG(mDan, xxPICVAT, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351182)).TrimStart()
                     Call GF_DISP(iRow, True, True)
-                    Call VF_KCOD_GOTO(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351188), True, True))
+                    Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351188), True, True))
                     Exit Sub
                 End If
             End If
@@ -294,7 +294,7 @@ Partial Public Class TIOSHEET
         ' Rewrites sBuf into this column after any of the mode changes above.
         fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351428), True, True)).Text = sBuf
         Call GF_DISP(iRow, True, True)
-        Call VF_KCOD_GOTO(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351436), True, True))
+        Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351436), True, True))
     End Sub
 
     ''' <summary>
@@ -324,7 +324,7 @@ Partial Public Class TIOSHEET
         Dim iRow As Integer = fpS.ActiveRowIndex
         Power공급가액()
         If cfgFWORK = 38 Then
-            Call VF_KCOD_GOTO(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351502), True, True))
+            Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351502), True, True))
         ElseIf aoeq Then
             Call Go셋트처리작업완료()
         Else
@@ -349,7 +349,7 @@ Partial Public Class TIOSHEET
         ' Defaults are filled only on a locked row or under setting 38. Otherwise the cursor moves
         ' and the chain stops here, so 지판처리 and Power명칭 do not run.
         If VIP잠금(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351562), True, True)) = False And cfgFWORK <> 38 Then
-            Call VF_KCOD_GOTO(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351570), True, True))
+            Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351570), True, True))
             Exit Sub
         End If
         If aodt = True Then Exit Sub
@@ -402,7 +402,7 @@ Partial Public Class TIOSHEET
             Dim sJcod As String = fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351664), True, True)).Text
 
             If VIP잠금(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351678), True, True)) = False And cfgFWORK <> 38 Then
-                Call VF_KCOD_GOTO(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351692), True, True))
+                Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351692), True, True))
                 Exit Sub
             End If
 

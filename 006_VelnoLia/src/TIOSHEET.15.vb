@@ -96,7 +96,7 @@ Partial Public Class TIOSHEET
     ''' The connection is opened only for the F전표보호 check. It is closed on both outcomes before
     ''' tUIBinding, and the grid is updated only when the check passes.
     ''' </summary>
-    Private Sub 전표읽기ToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt불러오기.Click
+    Private Sub aohv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt불러오기.Click
         F셀내용복구()
         Me.Cursor = Cursors.WaitCursor
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
@@ -108,8 +108,8 @@ Partial Public Class TIOSHEET
             Exit Sub
         End If
         conn.Close()
-        Dim t As Boolean = tUIBinding(True, True)
-        TDBGridUpdate()
+        Dim t As Boolean = aohx(True, True)
+        aohz()
         Me.Cursor = Cursors.Arrow
     End Sub
 #Region "전표읽기"
@@ -320,7 +320,7 @@ Partial Public Class TIOSHEET
                 lb사원.Text = DBUtil.GuraeRead("saup_name", mCust, False, False)
             End If
             Me.Cursor = Cursors.Arrow
-            F헤더표시()
+            F헤더버튼설정()
             Return True
         Else
             Me.Cursor = Cursors.Arrow
@@ -392,12 +392,12 @@ Partial Public Class TIOSHEET
                 fpS.Cells(0, 0, n자료수 - 1, fpS.ColumnCount - 1).Locked = True
             End If
         End If
-        F편집설정(conn)
+        aohy(conn)
         bt상호.Enabled = False
     End Sub
     ''' <summary>
     ''' Batch price update for several slips on one date: after a single FormLoad, each slip number
-    ''' is put into UpDownNO and loaded through tUIBinding. Its prices are then recalculated by
+    ''' is put into UpDownNO and loaded through aohx. Its prices are then recalculated by
     ''' OilUtil.F단가재처리 and the slip is saved.
     ''' </summary>
     Public Sub ctm단가재계산저장(ByVal c선택날짜 As String, ByVal al선택 As ArrayList)
@@ -407,7 +407,7 @@ Partial Public Class TIOSHEET
             mDate = util.DTOC(dt날짜.Value, False, 0)
             mJunNo = al선택.Item(i)
             UpDownNO.Value = mJunNo
-            tUIBinding(True, False)
+            aohx(True, False)
 
             OilUtil.F단가재처리(False, True, False, False, False) '금액재계산
             SaveData(False, False)

@@ -24,14 +24,14 @@ Partial Public Class TIOSHEET
     ''' cancels, saving fails, the date is refused, the slip is absent and new slips are not
     ''' allowed, or the permission or combo lookup fails. Returns True once the screen is set up.
     ''' </summary>
-    Private Function F전표열기(ByVal is원본 As Boolean, Optional ByVal is신규허용 As Boolean = False) As Boolean
+    Private Function aohx(ByVal is원본 As Boolean, Optional ByVal is신규허용 As Boolean = False) As Boolean
 
         Dim mConn As OleDbConnection                              'DB커넥션 인스턴스
 
         ' Checks the date in mDate again. A failure only warns and drops the date-update path; the
         ' open still continues.
         If mUpdate Then
-            If F날짜점검(CTOD(mDate)) = False Then SIGN("-IMP-날짜 입력 오류입니다. 전표를 다시 확인하세요.", 2, ICONINFORMATION, True, False, True) : mUpdate = False
+            If aoia(CTOD(mDate)) = False Then SIGN("-IMP-날짜 입력 오류입니다. 전표를 다시 확인하세요.", 2, ICONINFORMATION, True, False, True) : mUpdate = False
         End If
 
         ' The prompt appears only when TIO_UPDATE is 1. Yes keeps mUpdate, No clears it so only
@@ -276,7 +276,7 @@ Partial Public Class TIOSHEET
     ''' only when its ChkPass call returns False. The first rule that fails shows its message and
     ''' returns False.
     ''' </summary>
-    Private Function F날짜점검(ByVal dDate As Date) As Boolean
+    Private Function aoia(ByVal dDate As Date) As Boolean
         Dim mConn As OleDbConnection, mAdapt As OleDbDataAdapter, mTable As DataTable, sql As String
         ' The connection is never opened here; the data adapter's Fill opens and closes a closed
         ' connection by itself.
@@ -401,7 +401,7 @@ mEXIT:
         Return return_value
     End Function
     ''' <summary>
-    ''' Applies the same rules as F날짜점검, but to the dt날짜 picker value and on the caller's open
+    ''' Applies the same rules as aoia, but to the dt날짜 picker value and on the caller's open
     ''' connection. With is날짜복원 True, a failure also resets the picker and mDate.
     ''' </summary>
     Private Function F달력날짜점검(ByVal conn As OleDbConnection, Optional ByVal is날짜복원 As Boolean = True) As Boolean

@@ -18,7 +18,7 @@ Partial Public Class TIOSHEET
     ''' are offered as continue, cancel or open the existing slip. Control ends either on the 지판
     ''' field or in EditMode, and conn2 is shared by every step.
     ''' </summary>
-    Private Sub F거래처확정처리()
+    Private Sub F상호선택완료()
         Dim acomm1 As OleDbDataAdapter
         Dim conn2 As OleDbConnection
         Dim chkcust As Boolean

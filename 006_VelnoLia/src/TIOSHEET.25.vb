@@ -9,11 +9,11 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Copies the row arrays in aRows into the grid. Each array is indexed by column number. With
     ''' sPos "앞" the rows go above the active row and the rows below are pushed down; otherwise they
-    ''' go after the row returned by 마지막입력행. bCopy picks the log category, "행복사" or "행이동". Example:
+    ''' go after the row returned by 마지막품목행. bCopy picks the log category, "행복사" or "행이동". Example:
     ''' active row 5, RowCount 10 and 3 rows means rows 9..5 move to 12..8 and rows 5..7 receive the
     ''' copies.
     ''' </summary>
-    Private Sub 전행복사(ByVal aRows As ArrayList, Optional ByVal sPos As String = "앞", Optional ByVal bCopy As Boolean = False)
+    Private Sub F복사쓰기(ByVal aRows As ArrayList, Optional ByVal sPos As String = "앞", Optional ByVal bCopy As Boolean = False)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         Dim Mycode As String
@@ -37,7 +37,7 @@ Partial Public Class TIOSHEET
                 Next
             Next
         Else
-            mRow = 마지막입력행() + 1
+            mRow = 마지막품목행() + 1
             Call Row증가(aRows.Count, True)
         End If
         K = New IL91_BIGO2
@@ -239,7 +239,7 @@ Partial Public Class TIOSHEET
     ''' one down shifts one place lower, and the active row is blanked. Example: active row 3 of 8
     ''' means rows 7..3 move to 8..4 and row 3 is cleared.
     ''' </summary>
-    Private Sub 선행삽입()
+    Private Sub F빈줄삽입()
         Dim i As Integer
         Dim j As Integer
         Dim mRow As Integer

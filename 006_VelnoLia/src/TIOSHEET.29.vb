@@ -32,7 +32,7 @@ Partial Public Class TIOSHEET
     ''' Form state written here, such as mUpdate, bt품목_OK, 셋트포장처리중, is단축입력Array and is다음행이동, is read
     ''' by other handlers.
     ''' </summary>
-    Private Sub bt납품단축(sender As Object, e As EventArgs) Handles bt품목.Click
+    Private Sub aojd(sender As Object, e As EventArgs) Handles bt품목.Click
         ' Set to True only when the item's pack quantity replaces NEA; it then stops the
         ' default-quantity setting from overwriting the quantity cell when the cursor is placed.
         Dim 입수반영 As Boolean
@@ -484,7 +484,7 @@ Partial Public Class TIOSHEET
                         ' The employee commission is applied only when is사원수수료 is on and an
                         ' employee is set.
                         If is사원수수료 AndAlso mSa > 0 Then
-                            Call F사원수수료(ConnTemp, nR, mSa, nItem, NEA)
+                            Call OilUtil.F사원수수료(ConnTemp, nR, mSa, nItem, NEA)
                         End If
                         If is입출고창고용거래() = False Then
                             fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3378374))).Value = mJi
@@ -492,7 +492,7 @@ Partial Public Class TIOSHEET
                         fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3378384))).Value = nItem
                         fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3378396))).Value = ItemReadFast(ConnTemp, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3378408), nItem)
 
-                        Call F단위컬럼레코드(nR)
+                        Call OilUtil.F단위컬럼레코드(nR)
                         ' mHONG is cleared so that a value left by a previous item is not written
                         ' to this row; it is written only if PriceConv sets it.
                         mHONG = Nothing
@@ -677,7 +677,7 @@ Partial Public Class TIOSHEET
                     fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379160))).Text = lb사원.Text
                 End If
                 If is사원수수료 AndAlso mSa > 0 Then
-                    Call F사원수수료(ConnTemp, nR, mSa, nItem, NEA)
+                    Call OilUtil.F사원수수료(ConnTemp, nR, mSa, nItem, NEA)
                 End If
                 If is입출고창고용거래() = False Then
                     fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379168))).Value = mJi
@@ -761,7 +761,7 @@ Partial Public Class TIOSHEET
                 fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379382))).Value = NEA
                 fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379390))).Value = NPR
                 fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379404))).Text = mHONG
-                Call F단위컬럼레코드(nR)
+                Call OilUtil.F단위컬럼레코드(nR)
                 ' For kinds 15, 16 and 20, items whose class is 1 or 5 are set or BOM products.
                 ' The production quantity comes from JEJOinput unless the box-in field's last
                 ' character differs from the fixed text and this setting is 1, in which case
@@ -791,7 +791,7 @@ Partial Public Class TIOSHEET
                             NEA = drVAL(입력제조수량, True)
                             If NEA <> 0 Then
                                 fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379490))).Text = TRA(NEA, xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379498)).TrimStart
-                                Call F셋트판매(is파트리스트발생, jejoi.INDEX_NO, jejoi.BOM명칭, jejoi.등록제조수량)
+                                Call OilUtil.F셋트판매(is파트리스트발생, jejoi.INDEX_NO, jejoi.BOM명칭, jejoi.등록제조수량)
                                 셋트포장처리중 = True
                             End If
                         End If
@@ -803,7 +803,7 @@ Partial Public Class TIOSHEET
                 ' input, defaults and industry conversions are applied first.
                 If F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379504))) = False AndAlso isLot = False Then
                     Call GF_DISP(nR, True, True)
-                    Call ColA_위치(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379522)))
+                    Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379522)))
                 ElseIf F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379540))) = False Then
                     Dim NPR확인 As Decimal
                     NEA = drVAL(fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379548))).Text)
@@ -825,7 +825,7 @@ Partial Public Class TIOSHEET
                         Dim ITMP As String = ItemReadFast(ConnTemp, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379590), nItem)
                         Dim ITMPCODE As Integer = CInt(drVAL(SUBS(ITMP, 1, 2).Trim, True))
                         If ITMPCODE > 0 AndAlso ITMPCODE <> 11 Then
-                            Call F철강통합(nR)
+                            Call OilUtil.F철강통합(nR)
                         End If
                     Else
                         ' F특수업종(9) runs a query on an item field and calls s7n39윈텍 only when the
@@ -836,30 +836,30 @@ Partial Public Class TIOSHEET
                             Dim S11 As New DataTable
                             SDA1.Fill(S11)
                             If S11.Rows.Count > 0 AndAlso NullToNum(S11.Rows(0)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379694))) > 0 Then
-                                Call s7n39윈텍(nR, mHONG)
+                                Call OilUtil.s7n39윈텍(nR, mHONG)
                             End If
                         Else
                             Select Case config.cfgFWORK
                                 Case 7, 9, 14
-                                    Call s7n39윈텍(nR, mHONG)
+                                    Call OilUtil.s7n39윈텍(nR, mHONG)
                                 Case 17
                                 Case 26
                                     ' Business 26 converts the quantity through s26경화기업_박스환산 and
                                     ' sets a cell to the product of two cells rounded to two
                                     ' decimals.
-                                    fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379708))).Text = s26경화기업_박스환산(CDec(fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379716))).Text), CStr(ItemReadFast(ConnTemp, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379724), nItem)))
+                                    fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379708))).Text = OilUtil.s26경화기업_박스환산(CDec(fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379716))).Text), CStr(ItemReadFast(ConnTemp, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379724), nItem)))
                                     fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379734))).Text = ROUND(CDbl(fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379742))).Text) * CDbl(fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379750))).Text), 2)
                                 Case 50
-                                    Call s50진도기업_3x규격환산(nR)
+                                    Call OilUtil.s50진도기업_3x규격환산(nR)
                             End Select
                         End If
                     End If
 
                     Call GF_DISP(nR, True, True)
                     If config.cfgFWORK = 38 Then
-                        Call ColA_위치(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379758)))
+                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379758)))
                     Else
-                        Call ColA_위치(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379766)))
+                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379766)))
                     End If
                 Else
                     ' When no unit input is pending, the quantity is set to the default from
@@ -871,11 +871,11 @@ Partial Public Class TIOSHEET
                     Call F수량단가확인()
                     Call GF_DISP(nR, True, True)
                     If F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379814))) = False Then
-                        Call ColA_위치(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379824)))
+                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379824)))
                     ElseIf F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379834))) = False Then
-                        Call ColA_위치(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379842)))
+                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379842)))
                     ElseIf F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379850))) = False Then
-                        Call ColA_위치(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379858)))
+                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379858)))
                     ElseIf 셋트포장처리중 Then
                         Go셋트처리작업완료()
                     Else

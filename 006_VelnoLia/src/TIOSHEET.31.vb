@@ -13,7 +13,7 @@ Partial Public Class TIOSHEET
         Dim pROW, pCOL As Integer
         pROW = fpS.ActiveRowIndex
         pCOL = fpS.ActiveColumnIndex
-        ctmWORK(pSender.Name)
+        OilUtil.ctmWORK(pSender.Name)
         Try
             If aody Then
                 aokl(pROW, pCOL)
@@ -34,7 +34,7 @@ Partial Public Class TIOSHEET
     ''' Set-sale entry is opened with the fixed arguments True, 0, an empty string and 1.
     ''' </summary>
     Private Sub aojq(pSender As Object, pE As EventArgs) Handles ctm셋트판매.Click
-        F셋트판매(True, 0, "", 1)
+        OilUtil.F셋트판매(True, 0, "", 1)
     End Sub
     ''' <summary>
     ''' Order history is handled entirely by OilUtil.ctm주문내역; nothing from this form is passed in.
@@ -413,7 +413,7 @@ Partial Public Class TIOSHEET
         Dim mROW As Integer
         is전표저장요청 = False
         mROW = fpS.ActiveRowIndex
-        F입출금("")
+        OilUtil.F입출금("")
         '승인취소요청반영
         If 승인취소_성공_전표삭제요청 Then
             F삭제(False, False, False, False, mROW)

@@ -178,7 +178,7 @@ Partial Public Class TIOSHEET
     ''' save-and-close or drawer actions. Each toolbar action fires only when its button is
     ''' enabled. Focus moves to the toolstrip (F8 to bt신규) before the handler runs.
     ''' </summary>
-    Private Sub TIOSHEET_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TIOSHEET_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.S AndAlso bt저장.Enabled Then
             ToolStrip1.Focus() '콤보의 경우 저장포커스 순간 무시되어 이곳으로 포커스를 옮겨 준다.
             bt저장_Click(sender, e)
@@ -204,11 +204,11 @@ Partial Public Class TIOSHEET
             Case Keys.F3
                 If bt부가세.Enabled Then ToolStrip1.Focus() : bt부가세_Click(sender, e)
             Case Keys.F4
-                If bt입출금.Enabled Then ToolStrip1.Focus() : bt입출금_Click(sender, e)
+                If bt입출금.Enabled Then ToolStrip1.Focus() : aojt(sender, e)
             Case Keys.F5
                 ' F5 is marked handled even when bt거래표 is disabled.
                 e.Handled = True
-                If bt거래표.Enabled Then ToolStrip1.Focus() : bt거래표_Click(sender, e)
+                If bt거래표.Enabled Then ToolStrip1.Focus() : aois(sender, e)
             Case Keys.F6
                 If bt세금서.Enabled Then ToolStrip1.Focus() : bt세금서_Click(sender, e)
             Case Keys.F7

@@ -63,7 +63,7 @@ Partial Public Class TIOSHEET
                     fp.EditMode = True
                 Else
                     If ctm규격검색.Checked = True Then
-                        MoveToCell(fpS.ActiveRowIndex, f.pos(SPEC, True, True))
+                        aokl(fpS.ActiveRowIndex, f.pos(SPEC, True, True))
                     Else
                         If fpS.Cells(fpS.ActiveRowIndex, f.pos(ITEMCODE, True, True)).Locked = False Then
                             aodh = False
@@ -253,7 +253,7 @@ Partial Public Class TIOSHEET
     ''' Sets the active cell, calls aokb with True and then False, and reopens edit mode so typing
     ''' can continue in the new cell.
     ''' </summary>
-    Private Sub MoveToCell(ByVal row As Int32, ByVal col As Int32)
+    Private Sub aokl(ByVal row As Int32, ByVal col As Int32)
         fpS.SetActiveCell(row, col)
 
         aokb(True)

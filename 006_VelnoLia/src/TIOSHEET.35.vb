@@ -187,7 +187,7 @@ Partial Public Class TIOSHEET
     End Sub
 
 
-    Private Sub aomf(sender As Object, e As EventArgs)
+    Private Sub aomf(sender As Object, e As EventArgs) Handles MyBase.FormClosed
         ' Lowers the shared modal-window count by one.
         config.x모달창카운트 -= 1
     End Sub
@@ -516,8 +516,8 @@ Partial Public Class TIOSHEET
     End Sub
 
     Private Sub aonb(sender As Object, e As EventArgs) Handles bt과거품목검색이력.Click
-        ' aone runs before the menu is shown at offset (18, 0) from the button.
-        aone()
+        ' 최근검색목록만들기 runs before the menu is shown at offset (18, 0) from the button.
+        최근검색목록만들기()
         ct최근품목검색열.Show(bt과거품목검색이력, New Point(18, 0))
     End Sub
 

@@ -198,7 +198,7 @@ Partial Public Class TIOSHEET
     End Sub
 
     '토큰 인식기 리더기 사용시 작동 이벤트
-    Private Sub TIOSHEET_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TIOSHEET_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click
         ' 호출하는 작동이벤트가 없음  
         ' 모양을 유지시키기 위해서 사용.
     End Sub
@@ -213,7 +213,7 @@ Partial Public Class TIOSHEET
 
     End Sub
 
-    Private Sub TIOSHEET_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub TIOSHEET_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' When the config value is 1, WOLGEMAGAM is run on its own connection before the form is
         ' released.
         If cfg숫자("트랙백", "사용", "") = 1 Then
@@ -244,7 +244,7 @@ Partial Public Class TIOSHEET
         releaseObject(Fp달력)
     End Sub
 
-    Private Sub TIOSHEET_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub TIOSHEET_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = System.Windows.Forms.FormWindowState.Normal
 
         ' 종료시 메뉴내용 체크후 변화가 있으면 작업로그기록
@@ -253,13 +253,13 @@ Partial Public Class TIOSHEET
         Dim myStr As String
         Dim tmpCon As OleDb.OleDbConnection
 
-        ' With aocz set, closing skips the aoiz check and the change log entirely.
+        ' With aocz set, closing skips the F닫기확인 check and the change log entirely.
         If Me.aocz = True Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
-        ' When aoiz returns False the close is cancelled, but the menu comparison below still
+        ' When F닫기확인 returns False the close is cancelled, but the menu comparison below still
         ' runs.
-        If aoiz() = False Then
+        If F닫기확인() = False Then
             Me.Cursor = Cursors.Arrow
             e.Cancel = True
         End If
@@ -282,7 +282,7 @@ Partial Public Class TIOSHEET
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Public Sub TIOSHEET_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TIOSHEET_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' 시간단축을 위해서
         If xDR_POS작동중 = False Then
             ' Scanners are set up only when DalteVel.txt sits next to the executable and xDR_POS작동중

@@ -416,7 +416,7 @@ Partial Public Class TIOSHEET
     ''' The private String fields all default to Nothing. Comparing one with "" using = is True in
     ''' VB, but String.Equals or reading .Length on it is not safe until it is assigned.
     ''' </summary>
-    Private sValue1 As String
+    Private mHONG As String
     Private sValue2 As String
     Private sValue3 As String
     Private sValue4 As String
@@ -426,16 +426,16 @@ Partial Public Class TIOSHEET
     ''' Private flags start at False. Nothing in these declarations resets them, so a flag set once
     ''' stays set until code clears it.
     ''' </summary>
-    Private flag1 As Boolean
-    Private flag2 As Boolean
+    Private b단가변경가능 As Boolean
+    Private bt품목_OK As Boolean
     Private sValue7 As String
     Private sValue8 As String
     Private sValue9 As String
     Private sValue10 As String
-    Private flag3 As Boolean
-    Private flag4 As Boolean
-    Private flag5 As Boolean
-    Private flag6 As Boolean
+    Private 셋트포장처리중 As Boolean
+    Private is사원수수료 As Boolean
+    Private is다음행대기 As Boolean
+    Private m입력잠금 As Boolean
     Private flag7 As Boolean
     Private nValue1 As Integer
     ''' <summary>
@@ -456,12 +456,12 @@ Partial Public Class TIOSHEET
     ''' These are not WithEvents, so their events cannot use Handles. They share one field each, so
     ''' a new command or reader assigned here replaces the previous reference without closing it.
     ''' </summary>
-    Private dbCommand As System.Data.OleDb.OleDbCommand
+    Private CCM As System.Data.OleDb.OleDbCommand
     ''' <summary>
     ''' An open OleDbDataReader keeps its connection busy until Close or Dispose is called. Another
     ''' reader cannot run on that connection while this one is open.
     ''' </summary>
-    Private dbReader As System.Data.OleDb.OleDbDataReader
+    Private CRD As System.Data.OleDb.OleDbDataReader
     Private nValue4 As Integer
     Private sValue11 As String
     Private flag14 As Boolean
@@ -471,7 +471,7 @@ Partial Public Class TIOSHEET
     ''' assignment throws NullReferenceException, while UBound on Nothing throws
     ''' ArgumentNullException.
     ''' </summary>
-    Private textArray1 As String()
+    Private is단축입력Array As String() = New String() {}
     Private sValue12 As String
     Private sValue13 As String
     Private sValue14 As String

@@ -40,7 +40,7 @@ Partial Public Class Tio전표찾기
 
 #End Region
 
-    Private Sub Tio전표찾기_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Tio전표찾기_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restoring the Normal state first means the saved height, width, top and left are the
         ' restored bounds, not those of a maximised or minimised window.
         WindowState = System.Windows.Forms.FormWindowState.Normal
@@ -74,7 +74,7 @@ Partial Public Class Tio전표찾기
         util.fpSpread폰트(Fp, fps, "", "")
     End Sub
 
-    Private Sub Tio전표찾기_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tio전표찾기_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KeyPreview = True
         config.x모달창카운트 += 1
         ' The label menu needs n above zero and also either the new paid tier or cfgFWORK 21. With
@@ -117,7 +117,7 @@ Partial Public Class Tio전표찾기
         dt변경일자.Enabled = config.ChkPass("", 81, "")
         dt변경일자.Value = util.CTOD(mDate)
         ' Runs only after both range dates and the change date have been set from mDate.
-        apbk(False)
+        FFF검색(False)
         apae = True
     End Sub
 End Class

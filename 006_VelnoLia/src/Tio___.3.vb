@@ -558,7 +558,7 @@ Public Class Tio수발주
         End Select
     End Sub
 
-    Private Sub Fp세부_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+    Private Sub Fp세부_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Fp세부.KeyUp
         Dim KeyCode As System.Windows.Forms.Keys = eventArgs.KeyCode
         Select Case KeyCode
             Case Keys.Escape

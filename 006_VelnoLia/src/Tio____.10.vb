@@ -121,7 +121,7 @@ Partial Public Class Tio전표찾기
             End If
         Next
         Me.Cursor = Cursors.Arrow
-        Call 전표찾기(False)
+        Call FFF검색(False)
         MsgBox("선택된 전표들이 삭제 되었습니다.", MsgBoxStyle.Information, "선택삭제")
     End Sub
 

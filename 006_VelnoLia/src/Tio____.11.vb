@@ -117,7 +117,7 @@ Partial Public Class Tio전표찾기
             End If
         Next
 
-        Me계산(False)
+        FFF검색(False)
         MsgBox(mCmd & fC_작업완료, MsgBoxStyle.Information, fC_계정일괄변경)
     End Sub
 
@@ -215,7 +215,7 @@ Partial Public Class Tio전표찾기
             End If
         Next
         Me.Cursor = Cursors.Arrow
-        Me계산(False)
+        FFF검색(False)
 
         MsgBox(bun & fc_건PIM_SALES_10초간격으로원격전표테이블로전송_전송작업총건은_ & suREM & fc_입니다, MsgBoxStyle.Information, _
                fc_원격전표전송확인)

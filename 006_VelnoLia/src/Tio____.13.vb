@@ -178,12 +178,12 @@ Partial Public Class Tio전표찾기
     End Sub
 
     Private Sub ctm새로고침_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm새로고침.Click
-        apbk(False)
+        FFF검색(False)
     End Sub
 
     Private Sub ctm선택사원만표시_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm선택사원만표시.Click
         ctm선택사원만표시.Checked = Not ctm선택사원만표시.Checked
-        apbk(False)
+        FFF검색(False)
     End Sub
 
     ''' <summary>
@@ -226,13 +226,13 @@ Partial Public Class Tio전표찾기
         diary.ShowDialog()
         ' The grid is reloaded after the dialog closes, because the dialog may have created
         ' vouchers.
-        apbk(False)
+        FFF검색(False)
         Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub ctm경비전표표시_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm경비전표표시.Click
         ctm경비전표표시.Checked = Not ctm경비전표표시.Checked
-        apbk(False)
+        FFF검색(False)
     End Sub
 
     ''' <summary>
@@ -285,7 +285,7 @@ Partial Public Class Tio전표찾기
 
         dt1.Value = Today
         dt2.Value = Today
-        apbl(sender, e)
+        bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt어제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt어제.Click
@@ -294,7 +294,7 @@ Partial Public Class Tio전표찾기
             ' as they were and nothing is reloaded.
             dt1.Value = CTOD(DTOC(dt1.Value.AddDays(-1)))
             dt2.Value = dt1.Value
-            apbl(sender, e)
+            bt검색_Click(sender, e)
         Catch ex As Exception
 
         End Try
@@ -304,7 +304,7 @@ Partial Public Class Tio전표찾기
         Try
             dt1.Value = CTOD(DTOC(dt1.Value.AddDays(1)))
             dt2.Value = dt1.Value
-            apbl(sender, e)
+            bt검색_Click(sender, e)
         Catch ex As Exception
 
         End Try
@@ -316,13 +316,13 @@ Partial Public Class Tio전표찾기
 
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         If e.KeyCode = Keys.Enter Then
-            apbl(sender, e)
+            bt검색_Click(sender, e)
         End If
     End Sub
 
     ''' <summary>
     ''' Each change button first passes apcx, the permission and date check, then applies its change
-    ''' to the listed vouchers and reloads the grid through apbl.
+    ''' to the listed vouchers and reloads the grid through bt검색_Click.
     ''' </summary>
     Private Sub bt거래처변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처변경.Click
         If Not apcx(True) Then Exit Sub
@@ -330,35 +330,35 @@ Partial Public Class Tio전표찾기
         ' apan is whatever the last customer lookup returned, which can be 0 when that lookup
         ' picked nothing.
         apbv(apan, tb거래처.Text)
-        apbl(sender, e)
+        bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt날짜변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt날짜변경.Click
         If Not apcx(True) Then Exit Sub
 
         apbi(dt변경일자.Value)
-        apbl(sender, e)
+        bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt날짜복사_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt날짜복사.Click
         If Not apcx(True) Then Exit Sub
 
         apbj(dt변경일자.Value)
-        apbl(sender, e)
+        bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt사원변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt사원변경.Click
         If Not apcx(True) Then Exit Sub
 
         apbt(apam, tb사원.Text)
-        apbl(sender, e)
+        bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt사원삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt사원삭제.Click
         If Not apcx(True) Then Exit Sub
 
         apbu()
-        apbl(sender, e)
+        bt검색_Click(sender, e)
     End Sub
 
     ''' <summary>

@@ -25,7 +25,7 @@ Partial Public Class Tio전표찾기
         '
         If Not FreeFormUtil.CHK_FORM(열, fs.GetUpperBound(0), templ, "") Then Exit Sub
         '
-        apah = New fp유틸(Me.Fp)
+        apah = New fp유틸(Me.Fp) : mCol = apah : pVal = apah : xp = apah : u = apah : fp유틸 = apah : fpsCols = apah
         ' Rows 0 and 1 are always date and status; template columns start at row 2, so the array
         ' needs 열 + 2 rows.
         With apah

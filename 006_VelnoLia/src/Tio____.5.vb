@@ -7,6 +7,10 @@ Partial Public Class Tio전표찾기
     Inherits System.Windows.Forms.Form
 
     Private fp유틸 As fp유틸
+    ' Grid keys of the list columns read through fp유틸.pos.
+    Private Const n거래처코드List As String = "거래처코드"
+    Private Const n전표번호List As String = "전표번호"
+    Private Const n순번List As String = "순번"
     ''' <summary>
     ''' Count of checked, visible rows, recomputed on each grid cell click; it enables or disables
     ''' gb변경항목선택.

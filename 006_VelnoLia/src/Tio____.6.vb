@@ -14,7 +14,7 @@ Partial Public Class Tio전표찾기
     Private FIXPurchase As Boolean
 
     ''' <summary>
-    ''' Checks the date range, then runs Fff소계미사용변환 (which gets ExpChk) and Fps초기화 to reload the
+    ''' Checks the date range, then runs Fff소계미사용변환 (which gets ExpChk) and P전표조회 to reload the
     ''' grid. Unless 개별거래처 is checked, it then shows only the rows that match the search column and
     ''' text. Finally it totals the visible rows by slip type into sales and purchase sums and
     ''' writes the count and totals into the form title.
@@ -45,7 +45,7 @@ Partial Public Class Tio전표찾기
         End If
         ' A False result stops the search before the grid is reloaded.
         If Not Fff소계미사용변환(ExpChk) Then Return
-        Fps초기화()
+        P전표조회()
         ' With no rows, no column chosen or blank search text, the method stops after the reload,
         ' so the title totals are not updated.
         If fps.RowCount = 0 Or cb정렬.SelectedIndex < 0 Or tb검색.Text.Trim.Length = 0 Then Exit Sub
@@ -238,12 +238,12 @@ Partial Public Class Tio전표찾기
         f.MinimizeBox = False
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The array has one more slot than there are columns, and it keeps the current widths
-            ' before fpSPREAD_양식세팅 rebuilds the columns.
+            ' before apav rebuilds the columns.
             Dim lst(fps.ColumnCount) As Integer
             For EY = 0 To fps.ColumnCount - 1
                 lst(EY) = fps.Columns(EY).Width
             Next
-            fpSPREAD_양식세팅()
+            apav()
             ' Widths are restored by column index. A column beyond the saved ones, or one whose
             ' saved width was 0, gets width 50.
             For EY = 0 To fps.Columns.Count - 1
@@ -270,11 +270,11 @@ Partial Public Class Tio전표찾기
             ' The dialog's WORK code picks the change: date (D or S), employee (C), other (K) or
             ' customer (U). Any other code changes nothing.
             Select Case f.WORK
-                Case "D" : F날짜변경(f.dt1.Value)
-                Case "S" : F날짜변경S(f.dt1.Value)
-                Case "C" : F사원변경(f.mSa, f.tb사원.Text)
-                Case "K" : F기타변경()
-                Case "U" : F거래처변경(f.mCust, f.tb거래처.Text)
+                Case "D" : apbi(f.dt1.Value)
+                Case "S" : apbj(f.dt1.Value)
+                Case "C" : apbt(f.mSa, f.tb사원.Text)
+                Case "K" : apbu()
+                Case "U" : apbv(f.mCust, f.tb거래처.Text)
             End Select
         End If
     End Sub

@@ -42,7 +42,7 @@ Partial Public Class Tio전표찾기
             ctm날짜거래처사원변경.Enabled = False
             ctm발수신변경.Enabled = False
         Else
-            ctm단가재계산저장.Enabled = MainUt.VIP유료() AndAlso ChkPass("단가재계산저장")
+            ctm단가재계산저장.Enabled = MainUt.VIP유료() AndAlso ChkPass("단가재계산저장", 26)
             ctm날짜거래처사원변경.Enabled = ChkPass("날짜거래처사원일괄변경", eAuth.날짜거래처사원일괄변경)
             ' Enabled only when cfgFWORK equals 8; the click handler itself still requires exactly
             ' one selected row.
@@ -142,7 +142,7 @@ Partial Public Class Tio전표찾기
             MsgBox("완료하였습니다.", MsgBoxStyle.Information, "")
 
             ' Reloads the grid so the changed row shows its new values.
-            Call e검색(False)
+            Call FFF검색(False)
 
         End If
 

@@ -41,22 +41,24 @@ Partial Public Class Tio전표찾기
     ''' </summary>
     Private mAdapter As System.Data.OleDb.OleDbDataAdapter
     Private mCommandBuilder As System.Data.OleDb.OleDbCommandBuilder
-    Private mCommand1 As System.Data.OleDb.OleDbCommand
-    Private mCommand2 As System.Data.OleDb.OleDbCommand
-    Private mCommand3 As System.Data.OleDb.OleDbCommand
+    Private daIL As System.Data.OleDb.OleDbDataAdapter
+    Private fpsCols As fp유틸
+    Private cmdIL As System.Data.OleDb.OleDbCommand
+    Private cmdIL2 As System.Data.OleDb.OleDbCommand
+    Private mCommand As System.Data.OleDb.OleDbCommand
     Private mCommand4 As System.Data.OleDb.OleDbCommand
     ''' <summary>
     ''' An open OleDbDataReader keeps its connection busy until closed, so it must be closed before
     ''' the same connection runs another command.
     ''' </summary>
-    Private mReader As System.Data.OleDb.OleDbDataReader
+    Private rdIL As System.Data.OleDb.OleDbDataReader
     Private mTable As System.Data.DataTable
     ''' <summary>
     ''' A DataView sorts and filters through Sort and RowFilter without changing the rows of its
     ''' underlying DataTable.
     ''' </summary>
     Private mView As System.Data.DataView
-    Private mTable1 As System.Data.DataTable
+    Private dtIL As System.Data.DataTable
     Private mTable2 As System.Data.DataTable
     Private mTable3 As System.Data.DataTable
     Private mTable4 As System.Data.DataTable
@@ -71,17 +73,17 @@ Partial Public Class Tio전표찾기
     ''' <summary>
     ''' Two-dimensional Object array; each element holds any type and starts as Nothing.
     ''' </summary>
-    Private mData As Object(,)
-    Private mFlag1 As Boolean
+    Private m전표목록 As Object(,)
+    Private g코드자동입력 As Boolean
     Private mFlag2 As Boolean
-    Private mText1 As String
-    Private mText2 As String
-    Private mFpUtil As fp유틸
+    Private m승인번호 As String
+    Private m입력원 As String
+    Private mCol As fp유틸
     Private mTag As Object
-    Private mValue1 As Integer
+    Private g코드구분 As Integer
     Private mText3 As String
     Private mFlag3 As Boolean
-    Private mValue2 As Integer
+    Private m계정종류 As Integer
     Private mValue3 As Integer
     Private mValue4 As Integer
     Private mValue5 As Integer

@@ -139,7 +139,7 @@ Partial Public Class VATMULTI
     ''' characters each, top and left take 5 each, then each column width takes 3. The window state
     ''' is forced to Normal first, so the restored size is measured rather than the maximized one.
     ''' </summary>
-    Private Sub VATMULTI_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub VATMULTI_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         Dim s As String = ""
         s = s & drSTR(Me.Height, 4)
@@ -173,9 +173,9 @@ Partial Public Class VATMULTI
         End If
 
 
-        ' The setting is written only when the string differs from 창설정값, so an unchanged layout
+        ' The setting is written only when the string differs from apit, so an unchanged layout
         ' causes no write.
-        If 창설정값 <> s Then cfg(창설정키, s)
+        If apit <> s Then cfg(apis, s)
 
 
         ' This restores the FPART value that 화면초기화 saved and blanked on opening. It is restored
@@ -186,7 +186,7 @@ Partial Public Class VATMULTI
 
     End Sub
 
-    Private Sub VATMULTI_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub VATMULTI_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         ' FpDB stays hidden unless xTEST is true. It is still defined and filled like the visible
         ' grid.

@@ -51,7 +51,7 @@ Partial Public Class VATMULTI
     ''' </summary>
     Private apjo As fp유틸
 
-    Private Sub VATMULTI_f화면조정()
+    Private Sub 설정불러오기()
 
         ' A blank saved layout falls back to apir, so the slices below always read the default
         ' rather than spaces.

@@ -19,7 +19,7 @@ Partial Public Class VATMULTI
     ''' what is left and attaches note lists. Every step writes to FpS, so the order of the steps
     ''' matters.
     ''' </summary>
-    Private Sub apkw(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색.Click
+    Private Sub bt검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색.Click
         Dim p, seq, bun, 신고년도, 부서 As Integer
         Dim e2, e3, q1, q2 As Decimal
         Dim Aptable As DataTable

@@ -161,21 +161,21 @@ Partial Public Class VATMULTI
 
         Dim 키 As String
 
-        외한줄 = NullToNum(dv(i)("매출매입구분"))
-        공급가액 = dv(i)("공급가액")
+        외한줄 = NullToNum(apjc(i)("매출매입구분"))
+        공급가액 = apjc(i)("공급가액")
 
         ' The key base is 사업번호, 관리코드 or drSTR of 관리대장번호 with 7, depending on which radio button is
         ' checked.
         If rd사업번호.Checked Then
-            사업번호 = NullToStr(dv(i)("사업번호"))
+            사업번호 = NullToStr(apjc(i)("사업번호"))
         ElseIf rd관리코드.Checked Then
-            사업번호 = NullToStr(dv(i)("관리코드"))
+            사업번호 = NullToStr(apjc(i)("관리코드"))
         Else
-            사업번호 = drSTR(dv(i)("관리대장번호"), 7)
+            사업번호 = drSTR(apjc(i)("관리대장번호"), 7)
         End If
-        부가세 = drSTR(dv(i)("미수금번호"), 7)
-        사원코드 = dv(i)("사원코드")
-        일자 = drSTR(dv(i)("거래일자"), 5)
+        부가세 = drSTR(apjc(i)("미수금번호"), 7)
+        사원코드 = apjc(i)("사원코드")
+        일자 = drSTR(apjc(i)("거래일자"), 5)
         키 = ""
 
         ' Filter options by position: 1 drops zero supply; 2 drops zero supply unless 매출매입구분 is 0;

@@ -57,7 +57,7 @@ Partial Public Class VATMULTI
     ''' sender; when allYes is False it skips the checks, records the issues and prints them. Every
     ''' path ends early on the first failed check.
     ''' </summary>
-    Private Sub apkz(allYes As Boolean, cExcel As Boolean)
+    Private Sub F출력처리(allYes As Boolean, cExcel As Boolean)
         Dim arrList As New ArrayList
         arrList.Add(VatUtil.sv공급자대체("회사명", "", "", False, 0))
         ' The connection is needed only until the line building below, and every early exit before
@@ -278,7 +278,7 @@ Partial Public Class VATMULTI
         End If
 
         ' Rebuilds the screen so that the sent rows show their new state.
-        cmd작성_Click(New Object(), New EventArgs)
+        bt검색_Click(New Object(), New EventArgs)
     End Sub
     ''' <summary>
     ''' Builds the invoice lines for FpS row s from the filtered sales data into the parallel

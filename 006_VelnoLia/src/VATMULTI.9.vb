@@ -166,7 +166,7 @@ Partial Public Class VATMULTI
     End Sub
 
 
-    Private Sub VATMULTI_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub VATMULTI_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
 
             ' Escape marks the key as handled before closing the form.

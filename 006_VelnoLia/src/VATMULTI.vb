@@ -28,37 +28,37 @@ Partial Public Class VATMULTI
     Dim vat거br_code As String
     Dim vat거br_name As String
     '출력원리 계산 변수들
-    Dim vat출력건수 As Integer
+    Dim aphx As Integer
     Dim vat배수 As Integer   'each  계산서의 한계 레코드 건수 ex) 30건 (vantype에 의해서 결정됨)
     '현재 계산서에 출력할 실제 건수
     Dim vat출력갯수 As Integer
     '은행 총 건수
-    Dim vat전체페이지 As Integer
+    Dim apia As Integer
     '현재 계산서 출력 번호
     Dim vat현재페이지 As Integer
 
     Dim vat모든건수 As Integer
-    Dim vat실제건수 As Integer
+    Dim apid As Integer
 
     ''' <summary>
     ''' Money totals are Decimal, which keeps base-ten amounts exact when added up. The counts and
     ''' page numbers above are Integer.
     ''' </summary>
-    Dim vat총액 As Decimal
+    Dim apie As Decimal
     Dim vat소득 As Decimal
     Dim vat주세 As Decimal
-    Dim vat부가세 As Decimal
-    Dim vat실제지급할액 As Decimal    '지기와 상계한 후 실제 지급할 액
+    Dim apih As Decimal
+    Dim apii As Decimal    '지기와 상계한 후 실제 지급할 액
 
     Dim vat암호 As Integer
     Dim vat장부구분 As Integer
     Dim pair_cnt As Integer
     Dim pair_val As Integer
 
-    Dim ddate1 As String
-    Dim ddate2 As String
-    Dim vats사원_ID As Integer
-    Private cb품목합산처리_index As Integer
+    Dim apin As String
+    Dim apio As String
+    Dim apip As Integer
+    Private apiq As Integer
     Private v전표번호 As String
     Private v사원_id As String
     Private v발행일 As String
@@ -72,10 +72,10 @@ Partial Public Class VATMULTI
     ''' Dt, Da and Dv start as Nothing. Each needs an assignment before any of its members is used,
     ''' or a NullReferenceException is thrown.
     ''' </summary>
-    Dim Dt As DataTable
-    Dim Da As OleDb.OleDbDataAdapter
+    Dim apja As DataTable
+    Dim apjb As OleDb.OleDbDataAdapter
 
-    Dim Dv As Data.DataView
+    Dim apjc As Data.DataView
     ' 기존값 유지
     Dim vat배열() As Collections.ArrayList
     ''' <summary>
@@ -106,11 +106,11 @@ Partial Public Class VATMULTI
     ''' This is an array of cell types that stays Nothing until sized, and it is separate from the
     ''' single combo field above.
     ''' </summary>
-    Dim cb품목합산처리_cellType As ComboBoxCellType()
+    Dim apjs As ComboBoxCellType()
     Dim gb집계방법2_value As String
     Private strVatNo가능 As String '############전산화법령개정########
     '##### select relation_REFRESH #####
-    Private gs As GS_Selector
+    Private apjv As GS_Selector
 
     ''' <summary>
     ''' DebuggerNonUserCode makes the debugger step over this method and treat it as non-user code.

@@ -39,7 +39,7 @@ Partial Public Class ValraTraDAM
         groupi.ShowDialog()
         If groupi.DialogResult = Windows.Forms.DialogResult.OK Then
             groupi.Dispose()
-            acyj()
+            DB불러오기()
         Else
             ' A cancelled dialog would leave the appended entry behind, so it is removed again
             ' with p추가취소 set.
@@ -77,7 +77,7 @@ Partial Public Class ValraTraDAM
         groupi.ShowDialog()
         If groupi.DialogResult = Windows.Forms.DialogResult.OK Then
             groupi.Dispose()
-            acyj()
+            DB불러오기()
         End If
 
     End Sub
@@ -107,7 +107,7 @@ Partial Public Class ValraTraDAM
         Dim bgrp As Boolean = ogrp.F명함삭제(acya)
 
         ' The list is refreshed only when the delete reports success.
-        If bgrp = True Then : acyj()
+        If bgrp = True Then : DB불러오기()
         End If
 
 

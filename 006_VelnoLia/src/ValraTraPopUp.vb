@@ -133,7 +133,7 @@ Partial Public Class ValraTraPopUp
         cellDB저장("거래처", NullToStr(dt거래처.Rows(0)("코드"))) : cellDB저장("거래처명", NullToStr(dt거래처.Rows(0)("상호")))
         pb한도 = NullToNum(dt거래처.Rows(0)("일반지급한도"))
         cellDB저장("장려금한도", TRA(pb한도, xxPICGUM, "X", -1, -1).Trim)
-        cellDB저장("장려금", TRA(NullToNum(dt거래처.Rows(0)("일반누적금액")), xxPICAMT, "X", -1, -1).Trim)
+        cellDB저장("장려금", TRA(NullToNum(dt거래처.Rows(0)("일반누적금액")), xxPICGUM, "X", -1, -1).Trim)
         cellDB저장("장려금잔액", TRA(pb한도 * 10000 - drVAL(ps, True), xxPICGUM, "X", -1, -1).Trim)
 
         Dim pa() As String

@@ -102,9 +102,9 @@ Partial Public Class WONJANG
         rd매출장.Enabled = ChkPass(80, 6, "")
         rd매입장.Enabled = ChkPass(81, 7, "")
         rd기타.Enabled = ChkPass(82, 8, "")
-        지점관리.F지점준비(lst지점, rd본사, rd지점, rd본지점, Tab지점및옵션, gb본지점선택)
+        ascg.F지점준비(lst지점, rd본사, rd지점, rd본지점, Tab지점및옵션, gb본지점선택)
         ' When the branch is not fixed, the default is head office plus branches.
-        If 지점관리.is지점고정 = False Then
+        If ascg.is지점고정 = False Then
             rd본지점.Checked = True
         End If
         If MAINWORK = foFOXA8 Then
@@ -216,7 +216,7 @@ NEXTPROG:
     ''' characters and combo indexes as one digit each. It then puts back the part settings
     ''' replaced at load and stops any running report thread.
     ''' </summary>
-    Private Sub WONJANG_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs)  '20011208
+    Private Sub WONJANG_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing '20011208
         If DEVMOD Then GoTo NEXTPROG
         Dim ABC$ = ""
         ABC$ += StrIF(rd개별처리.Checked, foFOXA38, foFOXA39)
@@ -246,20 +246,20 @@ NEXTPROG:
         CFG(foFOXA70, 원래FPART)
         CFG(foFOXA71, 원래FPART설정)
         ' Aborting here keeps a running report from continuing after the form is gone.
-        If 작업스레드 IsNot Nothing Then
-            작업스레드.Abort()
+        If arwo IsNot Nothing Then
+            arwo.Abort()
         End If
 NEXTPROG:
     End Sub
 
     ''' <summary>
-    ''' Initialises the controls, collects the option controls in a fixed order into 옵션컨트롤목록,
+    ''' Initialises the controls, collects the option controls in a fixed order into arvn,
     ''' marks loading as complete, and only then calls 옵션불러오기 and 화면설정.
     ''' </summary>
-    Private Sub WONJANG_Load(ByVal a As Object, ByVal b As System.EventArgs)
+    Private Sub WONJANG_Load(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         If DEVMOD Then GoTo NEXTPROG
         F로딩초기화()
-        옵션컨트롤목록 = New Object() {ck일계출력, ck월계출력, ck전체, ck수량, ck단가, ck금액, ck적요, _
+        arvn = New Object() {ck일계출력, ck월계출력, ck전체, ck수량, ck단가, ck금액, ck적요, _
         ckVAT, ck단가0, ck로트, rd관리비선택, rd전체관리비, rd매입장, rd매출장, rd기타, ck전체계정, _
         ck수량마이너스, ck지점거래포함, ck현금대체합산, ck개별거래처, ck개별사원, ck개별품목, ck외부파일작성용, _
         rd본지점, rd지점, rd본사, ck구분선표시, ck반제품, ck재공품, ck부재료, ck원재료, ck제품, ck상품, ck예비, _
@@ -273,7 +273,7 @@ NEXTPROG:
         ' button.
         PART아이디별LOAD(si, mi)
         If si.Length > 0 Then bt출력대분류.Visible = False
-        로딩완료 = True
+        arwn = True
 
         옵션불러오기(a, b)
         화면설정(a, b)
@@ -290,20 +290,20 @@ NEXTPROG:
         PARTSEL(False)
     End Sub
     Private Sub bt종료_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
-        ' The button caption set by 작업상태설정 tells the two states apart. The idle caption closes
+        ' The button caption set by aser tells the two states apart. The idle caption closes
         ' the form. The running caption aborts the report thread and restores the idle
         ' controls.
         If bt종료.Text.Trim = foFOXA72 Then
             Me.Close()
         Else
-            작업스레드.Abort()
-            작업상태설정(False)
+            arwo.Abort()
+            aser(False)
         End If
     End Sub
 
 
     ''' <summary>
-    ''' One handler serves all three branch options. 지점구분 is 1 for head office only, which hides
+    ''' One handler serves all three branch options. arws is 1 for head office only, which hides
     ''' the branch list and its buttons; 2 is for branches and 3 is for both, and these two show
     ''' them.
     ''' </summary>
@@ -311,17 +311,17 @@ NEXTPROG:
         If DEVMOD Then GoTo NEXTPROG
 
         If rd본사.Checked Then
-            지점구분 = 1
+            arws = 1
             lst지점.Visible = False
             bt일괄선택.Visible = False
             bt일괄취소.Visible = False
         ElseIf rd지점.Checked Then
-            지점구분 = 2
+            arws = 2
             lst지점.Visible = True
             bt일괄선택.Visible = True
             bt일괄취소.Visible = True
         ElseIf rd본지점.Checked Then
-            지점구분 = 3
+            arws = 3
             lst지점.Visible = True
             bt일괄선택.Visible = True
             bt일괄취소.Visible = True
@@ -344,40 +344,40 @@ NEXTPROG:
     End Sub
 
     ''' <summary>
-    ''' Timer1 runs only while a job is active. Elapsed seconds are now minus 시작시각; for example,
+    ''' Timer1 runs only while a job is active. Elapsed seconds are now minus arwr; for example,
     ''' a start of 3600 and a current value of 3725 give IX = 125, which ToTIME formats. When
-    ''' 작업완료 is set, the controls are reset and 결과폼 is shown. If the config number is 0, it
+    ''' arwq is set, the controls are reset and ascl is shown. If the config number is 0, it
     ''' opens as an MDI child of n메인폼.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
         진행표시()
-        Dim IX As Integer = CInt(ToSECOND(Now) - 시작시각)
+        Dim IX As Integer = CInt(ToSECOND(Now) - arwr)
         If IX > 0 Then
             lbTIME.Text = ToTIME(IX, False)
         End If
-        If 작업완료 Then
-            작업상태설정(False)
-            If cfg숫자(foFOXA73, foFOXA74, "") = 0 Then 결과폼.MdiParent = n메인폼
-            결과폼.Show()
-            결과폼.WindowState = FormWindowState.Normal
+        If arwq Then
+            aser(False)
+            If cfg숫자(foFOXA73, foFOXA74, "") = 0 Then ascl.MdiParent = n메인폼
+            ascl.Show()
+            ascl.WindowState = FormWindowState.Normal
         End If
 
     End Sub
     Private Sub 진행표시()
         ' A Maximum of zero or less would divide by zero below, and a Value above Maximum
         ' would throw, so both cases are skipped. For example, 30 of 120 shows 25 percent.
-        If PBar1.Maximum <= 0 Or 진행값 > PBar1.Maximum Then Exit Sub
-        PBar1.Value = 진행값
+        If PBar1.Maximum <= 0 Or arwp > PBar1.Maximum Then Exit Sub
+        PBar1.Value = arwp
         lbPer.Text = ROUND(PBar1.Value / PBar1.Maximum * 100, 1) & foFOXA75
     End Sub
     ''' <summary>
     ''' True means a job is starting: the timer starts, the start time is recorded and inputs
-    ''' are locked. False restores the idle state. Both paths clear 작업완료, so a stale finish flag
+    ''' are locked. False restores the idle state. Both paths clear arwq, so a stale finish flag
     ''' cannot reopen the result form.
     ''' </summary>
-    Private Sub 작업상태설정(ByVal a As Boolean)
+    Private Sub aser(ByVal a As Boolean)
         If DEVMOD Then GoTo NEXTPROG
-        작업완료 = False
+        arwq = False
         Timer1.Enabled = a
         bt인쇄.Enabled = Not a
         ' The all-accounts box is usable only when idle and with the other-books option
@@ -405,21 +405,21 @@ NEXTPROG:
         ck동일품명합산_brinoVia.Enabled = Not (a OrElse MAINWORK = foFOXA78)
         ck품목별집계.Enabled = Not a
         ' The account list and cost group box are disabled only on start. On the idle path,
-        ' 장부선택변경 is called instead so that book-dependent states are recomputed.
+        ' asfh is called instead so that book-dependent states are recomputed.
         If a Then
             lst계정.Enabled = Not a
             gb관리비.Enabled = Not a
-            시작시각 = CInt(ToSECOND(Now))
+            arwr = CInt(ToSECOND(Now))
             bt종료.Text = foFOXA79
         Else
-            장부선택변경(New Object(), New System.EventArgs())
+            asfh(New Object(), New System.EventArgs())
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             bt종료.Text = foFOXA80
         End If
         ' F라이트제한 runs after all enable settings so its limits take precedence. Progress is
         ' then reset to zero and redrawn.
         F라이트제한()
-        진행값 = 0
+        arwp = 0
         진행표시()
 NEXTPROG:
     End Sub

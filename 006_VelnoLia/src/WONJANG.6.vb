@@ -12,7 +12,7 @@ Partial Public Class WONJANG
 	''' <summary>
 	''' Layout 1 writes ten columns into the last row of the grid.
 	''' </summary>
-	Private Sub 의료유형1()
+	Private Sub asey()
 		ascl.isCSV포맷강제출력 = True
 		
 		ascl.Text = util.STRT(util.DTOC4(dt1.Value, False), "", "")
@@ -75,7 +75,7 @@ Partial Public Class WONJANG
 	''' Layout 2 repeats layout 1 line for line, so a change made to only one of them leaves the
 	''' other unchanged.
 	''' </summary>
-	Private Sub 의료유형2()
+	Private Sub asez()
 		ascl.isCSV포맷강제출력 = True
 		
 		ascl.Text = util.STRT(util.DTOC4(dt1.Value, False), "", "")
@@ -120,7 +120,7 @@ Partial Public Class WONJANG
 		ascl.fpS.Cells(i, 0, i, 9).Formula = Nothing
 	End Sub
 	
-	Private Sub 의료유형3()
+	Private Sub asfa()
 		Dim i As Integer = ascl.fpS.RowCount - 1
 		If i = 0 Then
 			' On the first call the grid gains a row so that row 0 can hold the header labels. The
@@ -174,7 +174,7 @@ Partial Public Class WONJANG
 	''' <summary>
 	''' Layout 4 writes fifteen columns and puts its header in row 0 as layout 3 does, so j = i - 1.
 	''' </summary>
-	Private Sub 의료유형4()
+	Private Sub asfb()
 		Dim i As Integer = ascl.fpS.RowCount - 1
 		If i = 0 Then
 			ascl.fpS.RowCount += 1

@@ -281,7 +281,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Closes the form on Escape and marks the key as handled so it goes no further.
     ''' </summary>
-    Private Sub asfl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub asfl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True

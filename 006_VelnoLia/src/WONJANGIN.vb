@@ -76,7 +76,7 @@ Partial Public Class WONJANG
     ''' at grid row xROWC, and finally hands the row either to a history routine or to asfc. In
     ''' merged mode it can move asbz forward over several rows.
     ''' </summary>
-    Private Sub 원장입력(ByVal oConn As OleDbConnection, ByVal xROWC As Integer) '원장입력
+    Private Sub aseu(ByVal oConn As OleDbConnection, ByVal xROWC As Integer) '원장입력
         Dim sCMD As OleDbCommand
         Dim nCnt As Integer
         Dim nSRSQ As Integer

@@ -330,6 +330,6 @@ NoIJUM:
     <WebMethod()>
     Public Function QnaSub(ByVal cUserKey As String, ByVal autokey As Integer) As DataTable
         ' Passes the call straight to WS_Util1.QnaSub and returns its table unchanged.
-        Return util_Class.WS_Util1.QnaSub(cUserKey, autokey)
+        Return WS_Util1.QnaSub(cUserKey, autokey)
     End Function
 End Class

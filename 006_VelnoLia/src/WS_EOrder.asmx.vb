@@ -194,7 +194,7 @@ Public Function HelloWorld() As String
 
         ' Fields are token, name, phone, mobile, address, two text values, record index, one more
         ' text value and a number; a record index of 0 means add a new customer.
-        arr = drSPLIT(key, drTAB, 20, 1000) : sTK = arr(0)
+        arr = drSPLIT(key, chrTAB, 20, 1000) : sTK = arr(0)
         sNM = arr(1).Trim : TEL = arr(2).Trim : HP = arr(3).Trim
         ADDR = arr(4).Trim : sSE = arr(5).Trim : WON = arr(6).Trim
         urino = drVAL(arr(7), True) : E = arr(8).Trim : iCNO = drVAL(arr(9), True)
@@ -299,7 +299,7 @@ Public Function ItemAdd(ByVal key As String) As String
 
         ' Fields are token, project number, name, contact, project text, a text value, then four
         ' numbers and a final number used for cno; a record index of 0 adds a new staff row.
-        arr = drSPLIT(key, drTAB, 20, 1000) : sTK = arr(0)
+        arr = drSPLIT(key, chrTAB, 20, 1000) : sTK = arr(0)
         PJNO = drVAL(arr(1), True) : sNM = arr(2).Trim
         E = arr(3).Trim : sP = arr(4).Trim : WON = arr(5).Trim
         TEL = drVAL(arr(6), True) : HP = drVAL(arr(7), True) : AMT = drVAL(arr(8), True)

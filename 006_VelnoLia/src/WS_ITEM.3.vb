@@ -43,7 +43,7 @@ Partial Public Class WS_ITEM
    ''' </summary>
    Dim asoy, asoz As Int32
 
-   Private Sub aspn(a As Object, b As System.Windows.Forms.FormClosingEventArgs)
+   Private Sub aspn(a As Object, b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
       ' Normal state first, so that a maximized or minimized window saves its normal bounds and
       ' not the screen size.
@@ -121,7 +121,7 @@ Partial Public Class WS_ITEM
    End Sub
 
 
-   Private Sub aspo(a As Object, b As System.EventArgs)
+   Private Sub aspo(a As Object, b As System.EventArgs) Handles MyBase.Load
       ' Raises the shared count of open modal windows while this one is open.
       config.x모달창카운트 += 1
       Me.KeyPreview = True
@@ -221,10 +221,10 @@ Partial Public Class WS_ITEM
          ctm다중선택모드.Enabled = False
       End If
 
-      ' Search options must be restored before aspq runs. aspp needs asof, so asof is set just
+      ' Search options must be restored before F초기설정 runs. aspp needs asof, so asof is set just
       ' before it.
       F조회환경()
-      aspq()
+      F초기설정()
 
       asof = SUBS(asoe, 19, 10000000) : aspp()
 
@@ -241,7 +241,7 @@ Partial Public Class WS_ITEM
          Now품목코드 = INITCODE
       End If
 
-      asps()
+      부품그리드자료불러오기()
 
       FpPart.Focus()
 

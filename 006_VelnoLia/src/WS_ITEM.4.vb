@@ -123,7 +123,7 @@ Partial Public Class WS_ITEM
         lstPart.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
         lstPart.Columns(0).Width = 1
         lstPart.Columns(2).Width = 35
-        asro(New Object(), New System.EventArgs())
+        pn대분류_SizeChanged(New Object(), New System.EventArgs())
         lstPart.Columns(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         lstPart.Columns(2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 

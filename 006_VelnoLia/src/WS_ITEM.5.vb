@@ -6,7 +6,7 @@ Partial Public Class WS_ITEM
     ''' objects and the inbound/outbound tables are built only when a column that needs them is
     ''' on the grid, and asot.pos returning -1 means that column is absent. Each cell is then
     ''' filled according to the field table asot.spFIELD. After the fill the method adjusts
-    ''' branch headers, calls asry, sorts if configured, sets the window title and places the
+    ''' branch headers, calls 선택항목_다시읽기, sorts if configured, sets the window title and places the
     ''' first selection.
     ''' </summary>
     Private Sub aspr(Optional ByVal a As Boolean = False)
@@ -646,8 +646,8 @@ obj설정_CONTINUE:
                 매장재고.F지점박스환산헤더변경()
             End If
 
-            ' asry runs after every cell is written and before any sort.
-            Me.asry()
+            ' 선택항목_다시읽기 runs after every cell is written and before any sort.
+            Me.선택항목_다시읽기()
 
             ' The sort uses three ascending keys on columns 3, 4 and 5. A config value of 2
             ' adds column 6, and 3 adds columns 6 and 7; any other value leaves the last two

@@ -24,9 +24,9 @@ Partial Public Class WS_ITEM
         ' here too.
         If bt삭제.Enabled = False Or lstItem.RowCount = 0 Then Return
 
-        ' External callers set Now품목코드 themselves, so aspv is skipped for them.
+        ' External callers set Now품목코드 themselves, so lstItemEnterCB is skipped for them.
         If p외부호출작업 = False Then
-            Call aspv()
+            Call lstItemEnterCB()
 
         End If
 
@@ -163,11 +163,11 @@ Partial Public Class WS_ITEM
             cnn.Close()
 
             ' Setting DialogResult closes the form when it was opened as a dialog; otherwise
-            ' aspt(False) reloads the list in place.
+            ' 품목그리드자료불러오기(False) reloads the list in place.
             If p외부호출작업 Then
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Else
-                Call aspt(False)
+                Call 품목그리드자료불러오기(False)
             End If
         Else
             cnn.Close()
@@ -182,8 +182,8 @@ Partial Public Class WS_ITEM
 
         If bt품목수정.Enabled = False Then Exit Sub
 
-        ' aspv runs before the guards, so the checks below see the current selection.
-        Call aspv()
+        ' lstItemEnterCB runs before the guards, so the checks below see the current selection.
+        Call lstItemEnterCB()
 
         If Array.IndexOf(x특수목적품목코드, Now품목코드) > -1 Then
             MsgBox("특수목적품목은 수정할 수 없습니다!", MsgBoxStyle.Critical, "오류")
@@ -207,7 +207,7 @@ Partial Public Class WS_ITEM
         ' The list is reloaded only when the edit window returns OK.
         If (nFrm.DialogResult = Windows.Forms.DialogResult.OK) Then
             nFrm.Dispose()
-            aspt(False)
+            품목그리드자료불러오기(False)
         End If
 
         FpItem.Focus()
@@ -300,8 +300,8 @@ Partial Public Class WS_ITEM
             nFrm.ShowDialog()
             If nFrm.DialogResult = Windows.Forms.DialogResult.OK Then
                 nFrm.Dispose()
-                ' aspt(True) reloads after an add, where the other paths pass False.
-                Call aspt(True)
+                ' 품목그리드자료불러오기(True) reloads after an add, where the other paths pass False.
+                Call 품목그리드자료불러오기(True)
             End If
         End If
 
@@ -314,7 +314,7 @@ Partial Public Class WS_ITEM
 
         If bt품목조회.Enabled = False Or lstItem.RowCount = 0 Then Return
 
-        Call aspv()
+        Call lstItemEnterCB()
 
         If Now품목코드 = 0 Then
             MsgBox("선택된 품목이 없습니다")
@@ -378,10 +378,10 @@ Partial Public Class WS_ITEM
             Case System.Windows.Forms.Keys.Home, System.Windows.Forms.Keys.End, _
             System.Windows.Forms.Keys.Up, System.Windows.Forms.Keys.Down
 
-                ' Moving through categories by keyboard calls aspu(True) then aspt(False), the
+                ' Moving through categories by keyboard calls lstPartCB(True) then 품목그리드자료불러오기(False), the
                 ' same pair used on cell entry and right-click.
-                Call aspu(True)
-                Call aspt(False)
+                Call lstPartCB(True)
+                Call 품목그리드자료불러오기(False)
 
             Case System.Windows.Forms.Keys.Delete, System.Windows.Forms.Keys.Insert
                 ' Delete and Insert are marked handled, so these keys stop here.
@@ -408,8 +408,8 @@ Partial Public Class WS_ITEM
 
     Private Sub FpPart_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles FpPart.EnterCell
 
-        Call aspu(True)
-        Call aspt(False)
+        Call lstPartCB(True)
+        Call 품목그리드자료불러오기(False)
 
     End Sub
 
@@ -428,18 +428,18 @@ Partial Public Class WS_ITEM
 
     Private Sub FpPart_CellDoubleClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles FpPart.CellDoubleClick
 
-        Call aspu(False)
+        Call lstPartCB(False)
 
     End Sub
 
     Private Sub FpPart_EditModeOff(ByVal sender As Object, ByVal e As System.EventArgs) Handles FpPart.EditModeOff
 
         ' Column 1 is locked again after every edit, so renaming needs a new unlock, which
-        ' CellDoubleClick through aspu(False) is the only path shown to give.
+        ' CellDoubleClick through lstPartCB(False) is the only path shown to give.
         lstPart.Columns(1).Locked = True
         asoq = False
 
-        Call aspu(True)
+        Call lstPartCB(True)
 
 
         ' The rename is written only for a selected category and only if EditChange set asop; the
@@ -491,18 +491,18 @@ Partial Public Class WS_ITEM
 
 
         ' A right-click first makes the clicked row active at column 0 and selects it, then
-        ' reloads as keyboard navigation does; a left click only calls aspu(True).
+        ' reloads as keyboard navigation does; a left click only calls lstPartCB(True).
         If e.Button = MouseButtons.Right Then
             If lstPart.RowCount = 0 Then Exit Sub
             rowS = e.Row
             lstPart.SetActiveCell(rowS, 0)
             lstPart.AddSelection(rowS, 0, 1, 1)
 
-            Call aspu(True)
-            Call aspt(False)
+            Call lstPartCB(True)
+            Call 품목그리드자료불러오기(False)
 
         Else
-            Call aspu(True)
+            Call lstPartCB(True)
 
         End If
 
@@ -558,8 +558,8 @@ Partial Public Class WS_ITEM
 
 
             Case System.Windows.Forms.Keys.Enter
-                ' Enter in the item grid hands off to asqz.
-                asqz()
+                ' Enter in the item grid hands off to ctm선택_Click.
+                ctm선택_Click()
 
         End Select
 

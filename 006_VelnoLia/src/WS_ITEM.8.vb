@@ -100,7 +100,7 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
 
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' Pressing Enter in the search box runs the same search as the search button.
-        If e.KeyCode = Keys.Enter Then bt검색_Click(sender, e)
+        If e.KeyCode = Keys.Enter Then 텍스트박스로우검색(sender, e)
     End Sub
     '-----------------------------------------------------------------------------------------------
     Private Sub ctm선택_Click()
@@ -191,7 +191,7 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
             End Try
         End If
         ' The list is reloaded so the changed 제외 states are shown.
-        If Not p외부호출작업 Then IsLoad_Item목록(False)
+        If Not p외부호출작업 Then 품목그리드자료불러오기(False)
     End Sub
 
     Private Sub ctm품목원장_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목원장.Click
@@ -235,13 +235,13 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
         End If
     End Sub
     Private Sub ctm품목수정_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목수정.Click
-        bt수정_Click(sender, e)
+        bt품목수정_Click(sender, e)
     End Sub
     Private Sub ctm품목추가_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목추가.Click
-        bt추가_Click(sender, e)
+        bt품목추가_Click(sender, e)
     End Sub
     Private Sub ctm품목조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목조회.Click
-        bt조회_Click(sender, e)
+        bt품목조회_Click(sender, e)
     End Sub
     Private Sub ctm품목삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목삭제.Click
         bt삭제_Click(sender, e)
@@ -256,32 +256,32 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
     End Sub
     Private Sub ctm중간문자검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm중간문자검색.Click
         ctm중간문자검색.Checked = Not ctm중간문자검색.Checked
-        Call IsLoad_Item목록(False)
+        Call 품목그리드자료불러오기(False)
     End Sub
     Private Sub ctm공란보기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm공란보기.Click
         ctm공란보기.Checked = Not ctm공란보기.Checked
         ' Unchecking is tested on ctm특수코드보기 here, not on the option just toggled.
         If ctm특수코드보기.Checked = False Then Call ctm다중선택비우기_Click(sender, e)
-        Call IsLoad_Item목록(False)
+        Call 품목그리드자료불러오기(False)
     End Sub
     Private Sub ctm제외품목보기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm제외품목보기.Click
         ctm제외품목보기.Checked = Not ctm제외품목보기.Checked
         If ctm제외품목보기.Checked = False Then Call ctm다중선택비우기_Click(sender, e)
         ' This option reloads the whole form rather than just the item list.
-        Call IsLoad_Item폼()
+        Call 부품그리드자료불러오기()
     End Sub
     Private Sub ctm특수코드보기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm특수코드보기.Click
         ctm특수코드보기.Checked = Not ctm특수코드보기.Checked
         If ctm특수코드보기.Checked = False Then Call ctm다중선택비우기_Click(sender, e)
-        Call IsLoad_Item목록(False)
+        Call 품목그리드자료불러오기(False)
     End Sub
     Private Sub ctm양식변경_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm양식변경.Click
         Dim new폼양식변경 As New frm양식변경(35)
         new폼양식변경.MinimizeBox = False
         ' Layout and list are rebuilt only when the layout dialog returns OK.
         If new폼양식변경.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Call Is양식변경()
-            Call IsLoad_Item목록(False)
+            Call F초기설정()
+            Call 품목그리드자료불러오기(False)
         End If
     End Sub
     '--------------------
@@ -294,15 +294,15 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
     End Sub
     Private Sub FpPart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
-    Private Sub lstPart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub lstPart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FpPart.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True
                 Me.Close()
             Case Keys.Delete And Not is한글연속입력
-                bt수정_Click(sender, e)
+                bt품목수정_Click(sender, e)
             Case Keys.Insert And Not is한글연속입력
-                bt추가_Click(sender, e)
+                bt품목추가_Click(sender, e)
             Case Keys.Space And Not is한글연속입력
                 tb검색.Focus()
             Case Keys.F2
@@ -339,7 +339,7 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
             lstPart.AddSelection(I행, 0, 1, 1)
             FpPart.ShowRow(0, I행, FarPoint.Win.Spread.VerticalPosition.Top)
             Now대분류코드 = CInt(util.drVAL(lstPart.Cells(I행, 2).Text, True))
-            Call IsLoad_Item목록(False)
+            Call 품목그리드자료불러오기(False)
             검색결과새로고침 = False
             ' Only a hit from a search begun at row 0 is remembered as the wrap-back target.
             If I검색시작행 = 0 Then
@@ -355,7 +355,7 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
             lstPart.SetActiveCell(prePART탐색행, 0) : lstPart.AddSelection(prePART탐색행, 0, 1, 1)
             FpPart.ShowRow(0, prePART탐색행, FarPoint.Win.Spread.VerticalPosition.Top)
             Now대분류코드 = CInt(util.drVAL(lstPart.Cells(prePART탐색행, 2).Text, True))
-            Call IsLoad_Item목록(False)
+            Call 품목그리드자료불러오기(False)
             검색결과새로고침 = False
         End If
         FpPart.Focus()
@@ -386,7 +386,7 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
         ' nothing is redrawn.
         If Not MainUt.JEGOCHECK(arrRID, Nothing) Then
         Else
-            Call IsLoad_Item목록(True)
+            Call 품목그리드자료불러오기(True)
         End If
         Cursor = Cursors.Arrow
     End Sub
@@ -412,7 +412,7 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
         Next
     End Sub
     '----------------
-    Private Sub 선택항목_적용()
+    Private Sub 선택항목_보충()
         Dim I품목코드, i1, i2 As Integer
         ' Rows not currently displayed are never visited, so their entries survive searches and
         ' category changes.

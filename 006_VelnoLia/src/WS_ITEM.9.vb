@@ -85,10 +85,10 @@ Partial Public Class WS_ITEM
         ctm다중선택모드.Checked = Not ctm다중선택모드.Checked
         is멀티체크 = ctm다중선택모드.Checked
         멀티체크후항목지우기()
-        리스트클릭(False)
+        품목그리드자료불러오기(False)
     End Sub
     Private Sub WS_ITEM_내역서입력_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm지점재고조회.Click
-        현재품목셋팅()
+        lstItemEnterCB()
         If Now품목코드 = 0 Then MsgBox("품목을 선택하세요") : Exit Sub
 
         Cursor.Current = Cursors.WaitCursor
@@ -125,7 +125,7 @@ Partial Public Class WS_ITEM
     End Sub
 
 
-    Private Sub WS_ITEM_Disposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WS_ITEM_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
         '창관리변수 감소
         x모달창카운트 -= 1
     End Sub
@@ -194,7 +194,7 @@ Partial Public Class WS_ITEM
         Dim conn As OleDbConnection
         Dim is제외 As Boolean
 
-        현재대분류셋팅(True)
+        lstPartCB(True)
         ' Category code 99 is refused with an error box before anything is read or written.
         If Now대분류코드 = 99 Then
             MsgBox("", MsgBoxStyle.Critical, "")
@@ -233,7 +233,7 @@ Partial Public Class WS_ITEM
             MainUt.F작업로그기록(conn, Now대분류코드 & "" & Now대분류명, "", False, "", 0, "")
         End If
         conn.Close()
-        대분류목록갱신()
+        부품그리드자료불러오기()
     End Sub
 
     ''' <summary>
@@ -245,7 +245,7 @@ Partial Public Class WS_ITEM
         Dim conn As OleDbConnection
         Dim is제외 As Boolean
 
-        현재대분류셋팅(True)
+        lstPartCB(True)
         conn = New OleDbConnection(ConnStr)
         conn.Open()
         cmd = conn.CreateCommand()
@@ -266,7 +266,7 @@ Partial Public Class WS_ITEM
             MainUt.F작업로그기록(conn, Now대분류코드 & "" & Now대분류명, "", False, "", 0, "")
         End If
         conn.Close()
-        대분류목록갱신()
+        부품그리드자료불러오기()
     End Sub
 
     Private Sub ctm재료별제품소속현황_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm재료별제품소속현황.Click
@@ -331,7 +331,7 @@ Partial Public Class WS_ITEM
             fm = MainUt.F품목화면("", Now품목코드, is포스)
             fm.is모달폼 = False
             fm.Show()
-            리스트클릭(True)
+            품목그리드자료불러오기(True)
         End If
         FpItem.Focus()
         Cursor.Current = Cursors.Arrow
@@ -356,7 +356,7 @@ Partial Public Class WS_ITEM
     End Sub
 
     Private Sub ctm발주현황_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm발주현황.Click
-        현재품목셋팅()
+        lstItemEnterCB()
         If Now품목코드 = 0 Then MsgBox("") : Exit Sub
 
         Cursor.Current = Cursors.WaitCursor
@@ -370,7 +370,7 @@ Partial Public Class WS_ITEM
     End Sub
 
     Private Sub ctm수주현황_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm수주현황.Click
-        현재품목셋팅()
+        lstItemEnterCB()
         If Now품목코드 = 0 Then MsgBox("") : Exit Sub
 
         Cursor.Current = Cursors.WaitCursor
@@ -382,7 +382,7 @@ Partial Public Class WS_ITEM
     End Sub
 
     Private Sub ctmLOT조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmLOT조회.Click
-        현재품목셋팅()
+        lstItemEnterCB()
         If Now품목코드 = 0 Then MsgBox("") : Exit Sub
 
         Dim fm As New LOT_seek
@@ -430,7 +430,7 @@ Partial Public Class WS_ITEM
     End Sub
 
     Private Sub ctm대분류별할인_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm대분류별할인.Click
-        현재대분류셋팅(True)
+        lstPartCB(True)
         Dim fm As New Vertical
         fm.대분류코드 = Now대분류코드
         ' An OK result from the Vertical form triggers no further action here.

@@ -115,8 +115,8 @@ Partial Public Class WS_ITEM
     Private li_row As Integer
     Private li_col As Integer
 
-    Private dt_재고조회 As DataTable
-    Private tb_재고조회 As DataTable
+    Private aspa As DataTable
+    Private aspb As DataTable
     ''' <summary>
     ''' A Long keeps the total in 64 bits, so sums beyond the Integer range do not overflow.
     ''' </summary>
@@ -133,11 +133,12 @@ Partial Public Class WS_ITEM
     ''' instances are created.
     ''' </summary>
     Private itemlot As ITEM_로트
-    Private itemlot_단건 As ITEM_로트
-    Private code4 As ITEM_CODE4
+    Private aspg As ITEM_로트
+    Private asph As ITEM_로트
+    Private aspi As New ITEM_CODE4
     Private my본사재고 As C본사재고
     ''' <summary>
-    ''' These two DataTables are separate objects from dt_재고조회 and tb_재고조회, so filling one leaves
+    ''' These two DataTables are separate objects from aspa and aspb, so filling one leaves
     ''' the others unchanged.
     ''' </summary>
     Private dt_ds_로트 As DataTable

@@ -173,7 +173,7 @@ ExitHandler:
         Return ""
     End Function
 
-    Private Function atag(ByVal cust핸폰 As String, ByVal cust명 As String, ByVal msg As String, ByVal 파일 As String())
+    Private Function Fmms(ByVal cust핸폰 As String, ByVal cust명 As String, ByVal msg As String, ByVal 파일 As String())
 
         '전송 방법
         Dim 전송방법 As Object = "VOICE"

@@ -481,7 +481,7 @@ Partial Public Class WS_TioSeek
         ' Looks up any earlier issue of this date, counterparty and serial. The later steps
         ' read the save number, issue number and status message after this call, and an
         ' "ERROR" prefix stops processing.
-        igErrMsg = F계산서재발행(wsEnv, s발행일자, nf2, 일련번호, True, i저장순번, i공급순번, i발행번호, ls취소메세지, s거래처_저장순번)
+        igErrMsg = F계산서재발행(wsEnv.Conn, s발행일자, nf2, 일련번호, True, i저장순번, i공급순번, i발행번호, ls취소메세지, s거래처_저장순번)
         If drLEFT(igErrMsg, 5) = "ERROR" Then
             Return igErrMsg
         End If

@@ -245,7 +245,7 @@ Partial Public Class WS_TioSeek
         Dim sResult As String = ""
         ' The re-issue runs before the export table is read. sStatus and dt계세금상태 are read
         ' afterwards as its outputs, and an "에러번호:" result ends the call.
-        sResult = F계산서재발행(drDB, idr_CD매출마감일, st작성일자월, idr_CD계산서자동, True, ERR_CNT, Err_CNT2, Err_CNT3, sStatus, dt계세금상태)
+        sResult = F계산서재발행(drDB.Conn, idr_CD매출마감일, st작성일자월, idr_CD계산서자동, True, ERR_CNT, Err_CNT2, Err_CNT3, sStatus, dt계세금상태)
         If drLEFT(sResult, 5) = "에러번호:" Then
             drSSRow = drSS.NewRow
             drSSRow.Item("구분") = DTOC4(Today, False)

@@ -34,7 +34,7 @@ Partial Public Class WS_TioSeek
     Dim CPS As Cfps
 
 
-    Private Function xCalc(Optional ByVal sDestInpt As String = "") As String
+    Private Function xCalcMaster(Optional ByVal sDestInpt As String = "") As String
         Dim K As Integer
         If sDestInpt = "" Then sDestInpt = StringStore.GetString(3705594) + UTIL.drLEFT(sDay, 2)
         Dim dr As OleDbDataAdapter

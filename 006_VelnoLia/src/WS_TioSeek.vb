@@ -349,15 +349,15 @@ Partial Public Class WS_TioSeek
     
     Private asyr As Boolean
     
-    Private asys As System.Data.DataTable
+    Private drSS As System.Data.DataTable
     
     ''' <summary>
     ''' A DataColumn can sit in only one table's Columns at a time; adding it to a second table
     ''' throws ArgumentException.
     ''' </summary>
-    Private asyt As System.Data.DataColumn
+    Private drColumn As System.Data.DataColumn
     
-    Private asyu As System.Data.DataRow
+    Private drSSRow As System.Data.DataRow
     
     Private asyv As System.Data.DataTable
     
@@ -372,9 +372,9 @@ Partial Public Class WS_TioSeek
     ''' handle, and web method calls run on worker threads, so access from a request needs
     ''' Control.Invoke.
     ''' </summary>
-    Private asyz As System.Windows.Forms.CheckBox
+    Private chk지점고정 As System.Windows.Forms.CheckBox
     
-    Private asza As System.Windows.Forms.CheckBox
+    Private chk지점허용 As System.Windows.Forms.CheckBox
     
     Private aszb As String
     

@@ -6,8 +6,8 @@ Partial Module WS_Util1
   ''' Writes error reports and customer messenger memos into tables on the host database. Each call
   ''' opens its own connection from config.HostConnStr and closes it in a Finally block. The two
   ''' DB에러리포트 overloads insert one AllError row stamped with the current date, the HH:mm time and
-  ''' config.VER_NO, and a failed insert is ignored without telling the caller. F메신저처리 builds one
-  ''' MEMOTABLE row from the Dr_Web company fields and returns whether the insert ran.
+  ''' config.VER_NO, and a failed insert is ignored without telling the caller. (Its F메신저처리, which
+  ''' builds one MEMOTABLE row from the Dr_Web company fields, stands in util.13.vb.)
   ''' </summary>
   Public Sub DB에러리포트(ByVal WEBID As String, ByVal ID As String, ByVal p에러 As String)
     Dim oCon As New OleDb.OleDbConnection(config.HostConnStr) : oCon.Open()
@@ -59,74 +59,5 @@ Partial Module WS_Util1
     End Try
   End Sub
 
-  ''' <summary>
-  ''' Returns True only when the insert runs; on any exception it shows the message in a MsgBox and
-  ''' returns False. stat defaults to "접수".
-  ''' </summary>
-  Public Function F메신저처리(ByVal oDr As Dr_Web, ByVal content As String, ByVal writer As String, Optional ByVal stat As String = "접수",
-                          Optional ByVal contenta As String = "",
-                           Optional ByVal writera As String = "",
-                           Optional ByVal sms As String = "") As Boolean
-    Dim oCon As New OleDb.OleDbConnection(config.HostConnStr) : oCon.Open()
-    Dim oCmd As OleDb.OleDbCommand = oCon.CreateCommand
-
-    ' Parameters are declared in the INSERT column order because the ? markers bind by position;
-    ' the names only serve the value lookups below.
-    oCmd.Parameters.Add("WEBID", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("ID", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("PID", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("CAT", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("CONTENT", OleDb.OleDbType.VarChar, 3000)
-    oCmd.Parameters.Add("CONTENTA", OleDb.OleDbType.VarChar, 3000)
-    oCmd.Parameters.Add("COMPANY", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("COMPNO", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("COMPTEL", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("CUSID", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("STAT", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("WRITER", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("WRITERA", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("CHTIME", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("READTIME", OleDb.OleDbType.Integer, 50)
-    oCmd.Parameters.Add("FNAME", OleDb.OleDbType.VarChar, 50)
-    oCmd.Parameters.Add("FILE", OleDb.OleDbType.Binary)
-    oCmd.Parameters.Add("CHTIMEORG", OleDb.OleDbType.VarChar, 50)
-
-    ' Joins the date text and the HH:mm time with a space, so at 09:30 the part after the space is
-    ' "09:30".
-    oCmd.Parameters("CHTIME").Value = util.DTOC4(Now, False) & " " & _
-        util.drLEFT(Format(Now, "HH:mm"), 5)
-    oCmd.Parameters("PID").Value = ""
-    oCmd.Parameters("WRITER").Value = writer
-    oCmd.Parameters("WRITERA").Value = writera
-    oCmd.Parameters("CONTENT").Value = content
-    oCmd.Parameters("CONTENTA").Value = contenta
-    oCmd.Parameters("COMPANY").Value = oDr.svCOMPANY
-    oCmd.Parameters("COMPNO").Value = oDr.svCOMPNO
-    oCmd.Parameters("COMPTEL").Value = oDr.svCOMPTEL
-    ' The customer ID goes into CUSID, while the ID column itself is left empty below.
-    oCmd.Parameters("CUSID").Value = oDr.xID
-    oCmd.Parameters("STAT").Value = stat
-    oCmd.Parameters("CAT").Value = ""
-    oCmd.Parameters("FNAME").Value = ""
-    oCmd.Parameters("CHTIMEORG").Value = ""
-    oCmd.Parameters("READTIME").Value = 0
-    oCmd.Parameters("ID").Value = ""
-    oCmd.Parameters("FILE").Value = Nothing
-    ' The WEBID column holds the sms argument, which is empty unless the caller passes one.
-    oCmd.Parameters("WEBID").Value = sms
-
-    oCmd.CommandText = "insert into MEMOTABLE (WEBID,ID,PID,CAT,CONTENT,CONTENTA,COMPANY,COMPNO,COMPTEL,CUSID" & _
-        ",STAT,WRITER,WRITERA,CHTIME,READTIME,FNAME,FILE,CHTIMEORG) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
-    Try
-      oCmd.ExecuteNonQuery()
-    Catch ex As Exception
-      MsgBox(ex.Message)
-      Return False
-    Finally
-      ' Runs before either Return, so the connection is closed after both success and failure.
-      oCon.Close()
-    End Try
-    Return True
-  End Function
 
 End Module

@@ -16,14 +16,14 @@ Partial Public Class XBROW
     ''' </summary>
     Dim 현재페이지 As Integer
 
-    Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
+    Private Sub athr(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
         ' A search always clears blank display and shows the paging panel before loading.
         is공란표시 = False
         pnPaging.Visible = True
 
         ' Only non-empty search text is recorded, with code 0 because no item is chosen yet.
         If tb검색.Text.Trim.Length > 0 Then
-            최근검색저장(0, tb검색.Text.Trim)
+            atjq(0, tb검색.Text.Trim)
         End If
 
         ' Paging restarts at the first page so the new result set is not opened at a stale page.
@@ -75,7 +75,7 @@ Partial Public Class XBROW
         ' Width changes made before loading finishes are ignored, so only user resizing is
         ' persisted.
         If is로드완료 = False Then Exit Sub
-        열너비저장()
+        F시트조정()
     End Sub
 
     Private Sub FpItem_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles FpItem.EnterCell
@@ -231,7 +231,7 @@ Partial Public Class XBROW
             ' The returned row is built from the code, name and second code columns of the active
             ' row, then stored as a recent search.
             arrObjADD(retArr, {lstitem.Cells(i, posCODE).Value, lstitem.Cells(i, posNAME).Value, lstitem.Cells(i, posCODE2).Value})
-            최근검색저장(lstitem.Cells(i, posCODE).Value, lstitem.Cells(i, posNAME).Value)
+            atjq(lstitem.Cells(i, posCODE).Value, lstitem.Cells(i, posNAME).Value)
             DialogResult = Windows.Forms.DialogResult.OK
         End If
         Me.Close()
@@ -436,7 +436,7 @@ Partial Public Class XBROW
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub FpItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FpItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FpItem.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 ' Marking the key handled keeps the Escape from reaching other handlers after the
@@ -446,7 +446,7 @@ Partial Public Class XBROW
         End Select
     End Sub
 
-    Private Sub XBROW_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub XBROW_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If util.cfg체크("111클릭으로_활성화_재460") = True Then Exit Sub
 
         Select Case e.KeyCode

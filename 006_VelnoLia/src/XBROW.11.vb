@@ -138,10 +138,10 @@ Partial Public Class XBROW
 
     Private Sub ctm폰트_Click(sender As Object, e As EventArgs) Handles ctm폰트.Click
         ' Any dialog result other than Cancel applies the chosen font to the sheet's default
-        ' style, and athg then runs.
+        ' style, and F시트조정 then saves it.
         If FontDlg.ShowDialog() <> DialogResult.Cancel Then
             lstitem.DefaultStyle.Font = FontDlg.Font
-            athg()
+            F시트조정()
         End If
     End Sub
 
@@ -157,9 +157,8 @@ Partial Public Class XBROW
         frm.Show()
     End Sub
 
-    Private Sub F모달창카운트감소(sender As Object, e As EventArgs)
-        ' This has no Handles clause, so it runs only when it is attached to an event elsewhere;
-        ' each call lowers config.x모달창카운트 by one.
+    Private Sub F모달창카운트감소(sender As Object, e As EventArgs) Handles Me.FormClosed
+        ' Runs when the form has closed; it lowers config.x모달창카운트 by one, undoing Load's count.
         config.x모달창카운트 = config.x모달창카운트 - 1
     End Sub
 

@@ -116,7 +116,7 @@ Partial Public Class XBROW
     ''' <summary>
     ''' Hands the spread control to util.releaseObject once the form has closed.
     ''' </summary>
-    Private Sub XBROW_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub XBROW_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Call util.releaseObject(FpItem)
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class XBROW
     ''' Saves the layout first. Then, in customer or item lookup only, it offers to store the chosen
     ''' search field as the default.
     ''' </summary>
-    Private Sub XBROW_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub XBROW_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim 답 As String
 
         ' Restoring the normal state first means F시트조정 saves normal bounds, not those of a
@@ -163,7 +163,7 @@ Partial Public Class XBROW
     ''' Moves the cursor to the search box when the window belongs to the main menu or the list is
     ''' still empty.
     ''' </summary>
-    Private Sub XBROW_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub XBROW_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If is메인메뉴 OrElse lstitem.RowCount = 0 Then
             tb검색.Focus()
         End If
@@ -173,7 +173,7 @@ Partial Public Class XBROW
     ''' Sets menus and labels per WORK mode, restores the saved bounds and picks the default search
     ''' field. It loads data unless isLoad is set, and then selects the first cell.
     ''' </summary>
-    Public Sub XBROW_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub XBROW_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' KeyPreview lets XBROW_KeyDown see keys before the focused control does.
         KeyPreview = True
         Me.Cursor = Cursors.WaitCursor
@@ -512,7 +512,7 @@ Partial Public Class XBROW
     ''' <summary>
     ''' Returns the value util.drVAL gives for the first two characters of the text, as an integer.
     ''' </summary>
-    Private Function 문자형변환_atfq(ByVal arg입력값 As String) As Int32   '폰트영역읽기
+    Private Function athl(ByVal arg입력값 As String) As Int32   '폰트영역읽기
         Return CInt(util.drVAL(util.drLEFT(arg입력값, 2), True))
     End Function
 

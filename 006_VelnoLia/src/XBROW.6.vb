@@ -22,7 +22,7 @@ Partial Public Class XBROW
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         lstitem.DataSource = dt_pub
         lstitem.RowHeader.Columns(0).Width = 40
-        Call athk()
+        Call F폰트조정()
         '----------------------
         Dim r, i, c, gu1, gu2, gu3, aa As Integer
         Dim ic As Integer

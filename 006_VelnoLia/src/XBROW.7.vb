@@ -202,10 +202,10 @@ Partial Public Class XBROW
     End Sub
 
     ''' <summary>
-    ''' The confirm button only calls athz with True.
+    ''' The confirm button only calls 항목선택처리 with True.
     ''' </summary>
-    Private Sub athm(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt확인.Click
-        athz(True)
+    Private Sub bt확인_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt확인.Click
+        항목선택처리(True)
     End Sub
 
     ''' <summary>
@@ -339,7 +339,7 @@ Partial Public Class XBROW
     ''' Unlike edit and delete, viewing is not blocked by linked transactions. The viewer is
     ''' shown through 폼출력 rather than ShowDialog.
     ''' </summary>
-    Private Sub atho(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt항목조회.Click
+    Private Sub bt항목조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt항목조회.Click
         If atga Or Not bt항목조회.Enabled Then Exit Sub
         Dim i As Integer
         i = lstitem.ActiveRowIndex
@@ -408,7 +408,7 @@ Partial Public Class XBROW
     ''' The delete handler applies the same linked-transaction check as edit. For clients it
     ''' also refuses codes listed in config.OUTARR.
     ''' </summary>
-    Private Sub athp(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt삭제.Click
+    Private Sub bt항목삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt삭제.Click
         Dim i As Integer
         Dim 삭제여부 As Boolean
         If atga Or Not bt삭제.Enabled Then Exit Sub

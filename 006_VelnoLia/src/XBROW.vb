@@ -41,21 +41,21 @@ Partial Public Class XBROW
     Private Now열 As Int32
     Private Now행 As Int32
     Private Row번호 As Int32
-    Private old조건명 As String
-    Private old코드값 As String
-    Private Todo As String
-    Private Work_Key As String
+    Private atfn As String
+    Private atfo As String
+    Private atfp As String
+    Private atfq As String
     Private is데이터수정 As Boolean
-    Dim Top번호 As Int32
-    Dim Left번호 As Int32
+    Dim atfs As Int32
+    Dim atft As Int32
     Dim UserID As String
-    Dim Item_type As String
-    Dim con_kind As String
+    Dim atfv As String
+    Dim atfw As String
     ''' <summary>
     ''' Declared without bounds, so arrPhone is Nothing until assigned, and reading its Length
     ''' before then throws a NullReferenceException.
     ''' </summary>
-    Dim arrPhone() As String
+    Dim atfx() As String
     Dim hasHorizontal As Boolean
     Dim dt바로가기 As DataTable
     Dim is사원정렬순서 As Boolean
@@ -85,7 +85,7 @@ Partial Public Class XBROW
 
     Public f As fp유틸
     Dim col상품번호열 As Integer
-    Dim 사원기준열 As Integer
+    Dim atgg As Integer
 
     Dim 추가탭번호 As String
     Dim 추가탭표시항목 As String
@@ -105,7 +105,7 @@ Partial Public Class XBROW
     ''' </summary>
     Dim last조회시각 As DateTime
     Dim arr중간 As ArrayList
-    Dim old검색어 As String
+    Dim atgo As String
     Dim GI_MAIN_DT As DataTable
     Dim arr이체은행 As Object
     Dim retStr As String
@@ -129,7 +129,7 @@ Partial Public Class XBROW
     Dim s사업구분참조필드 As String
     Dim s변경전참조사원코드 As String
     Dim s변경후참조사원코드 As String
-    Dim s카드정렬 As String
+    Dim athe As String
 #End Region '멤버변수설정
 
 #Region " Windows Form Designer generated code "

@@ -33,7 +33,7 @@ Partial Public Class XCARD
     Dim b초기자료적용 As Boolean
     Dim fp설정 As fp유틸
 
-    Private Sub XCARD_폼언로드_시점(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub XCARD_폼언로드_시점(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Not StringPool.IsSet(20244) Then Return
         ' Restores the window before measuring, so the stored size and position are the normal
         ' bounds rather than maximized or minimized ones.
@@ -62,7 +62,7 @@ Partial Public Class XCARD
 
         If bt저장.Enabled = True Then
             Select Case MsgBox(StringPool.Get(3776556), MsgBoxStyle.YesNoCancel, StringPool.Get(3776588))
-                Case MsgBoxResult.Yes : bt저장_Click(sender, e)
+                Case MsgBoxResult.Yes : 저장(sender, e)
                 Case MsgBoxResult.No
                 ' Cancel keeps the form open. Yes saves and then lets the close continue. No
                 ' closes without saving.
@@ -72,7 +72,7 @@ Partial Public Class XCARD
 
     End Sub
 
-    Private Sub XCARD_폼로드_시점(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub XCARD_폼로드_시점(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If StringPool.IsSet(20248) Then Return
 
         Me.KeyPreview = True
@@ -143,9 +143,9 @@ Partial Public Class XCARD
                 fp.Search(0, CStr(p수정코드), False, True, True, False, 0, fp설정.pos(StringPool.Get(3777030), True, True), fpS.RowCount - 1, fp설정.pos(StringPool.Get(3777048), True, True), wh, wl)
                 If wh > -1 Then
                     fpS.SetActiveCell(wh, 0) : fpS.AddSelection(wh, 0, 1, 1) : fp.ShowRow(0, wh, VerticalPosition.Center)
-                    Call 후처리_수정(sender, e)
+                    Call bt수정_Click(sender, e)
                 End If
-            Else : Call 후처리_추가(sender, e)
+            Else : Call bt추가_Click(sender, e)
             End If
         End If
     End Sub

@@ -174,10 +174,10 @@ Partial Public Class XCARD
         gb검색.Enabled = True
         ' The same reset sequence appears in the close/query handler. Here it also sets the
         ' caption back to the close state.
-        Call atqo(False)
+        Call 입력가능설정(False)
         bt저장.Enabled = False
         bt승인및취소요청.Enabled = False
-        Call atqp()
+        Call 승인버튼색설정()
         bt종료.Text = "종료"
         fp.Enabled = True
 
@@ -268,10 +268,10 @@ Partial Public Class XCARD
             bt수정.Enabled = True
             bt삭제.Enabled = True
             gb검색.Enabled = True
-            Call atqo(False)
+            Call 입력가능설정(False)
             bt저장.Enabled = False
             bt승인및취소요청.Enabled = False
-            Call atqp()
+            Call 승인버튼색설정()
             bt종료.Text = "조회"
             fp.Enabled = True
             If atoo Then

@@ -207,7 +207,7 @@ Partial Public Class XCARD
         bt저장.Enabled = True
         bt승인및취소요청.Enabled = (cfg숫자("스마트승인", , "") >= 1 AndAlso F특수업종(5))
         bt종료.Text = "취소(ESC)"
-        tb보조성활성(True)
+        입력가능설정(True)
 
         ' The grid and the search group are disabled while entering data. This keeps a
         ' selection change from running fpDisp and overwriting the unsaved inputs.
@@ -363,7 +363,7 @@ Partial Public Class XCARD
         Call infoDisp()
 
         bt종료.Text = "취소(ESC)"
-        tb보조성활성(True)
+        입력가능설정(True)
 
         fp보조성_클릭(sender, e)
 
@@ -378,7 +378,7 @@ Partial Public Class XCARD
         ' inputs unlocked.
         If m승인요청중여부 = "승인및취소요청" Then
             bt승인및취소요청.Enabled = False
-            tb보조성활성(False)
+            입력가능설정(False)
             tb거래처.Enabled = True
             tb사업번호.Enabled = True
             tb비고.Enabled = True

@@ -96,7 +96,7 @@ Partial Public Class XMEMO
     ''' <summary>
     ''' Same Escape-to-close logic as atxm, taking a sender and key arguments.
     ''' </summary>
-    Private Sub atxn(ByVal a As Object, ByVal b As KeyEventArgs)
+    Private Sub atxn(ByVal a As Object, ByVal b As KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             Case Keys.Escape
                 b.Handled = True

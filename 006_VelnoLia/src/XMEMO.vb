@@ -11,6 +11,10 @@ Imports dznet.dz포트
 Partial Public Class XMEMO
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

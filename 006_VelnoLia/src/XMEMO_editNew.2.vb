@@ -106,7 +106,7 @@ Partial Public Class XMEMO_editNew
         읽음기록()
     End Sub
 
-    Private Sub XMEMO_editNew_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub XMEMO_editNew_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
     End Sub
 
     ''' <summary>
@@ -118,7 +118,7 @@ Partial Public Class XMEMO_editNew
         End If
     End Sub
 
-    Private Sub XMEMO_editNew_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub XMEMO_editNew_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(20536) Then Exit Sub
         ' When config.x종료 is set, only the thread is stopped. There is no save prompt and XMEMO제거
         ' is skipped.
@@ -163,7 +163,7 @@ Partial Public Class XMEMO_editNew
     ''' On losing focus, the selection is collapsed and focus returns to the body. With is사이즈정상모드로열기
     ''' the window is forced to Normal, which clears 마지막수정 through OnClientSizeChanged.
     ''' </summary>
-    Private Sub Form1_Deactivate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Deactivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         tb본문.SelectionLength = 0
         Me.tb본문.Focus()
         If Me.is사이즈정상모드로열기 Then
@@ -175,7 +175,7 @@ Partial Public Class XMEMO_editNew
         End Try
     End Sub
 
-    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Activated can fire before Load finishes, so no refresh happens until setup is complete.
         If 폼로딩완료 = False Then Exit Sub
         화면갱신(True, False)
@@ -206,7 +206,7 @@ Partial Public Class XMEMO_editNew
 
     End Sub
 
-    Private Sub XMEMO_editNew_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub XMEMO_editNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(20540) Then
             ' KeyPreview lets the form's key handlers see keys before the focused control does.

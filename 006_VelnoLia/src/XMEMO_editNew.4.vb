@@ -164,7 +164,7 @@ Partial Public Class XMEMO_editNew
     ''' Sets the background of the body area from newColor. A non-blank colour stored in config then
     ''' replaces newColor for the grid and for every control after it.
     ''' </summary>
-    Private Sub aufu(ByVal newColor As Color)
+    Private Sub F바닥셋팅색변경(ByVal newColor As Color)
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(20564) Then Return
         pn콘트롤탑.BackColor = newColor
         pn콘트롤바틈.BackColor = newColor
@@ -198,7 +198,7 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' Sets only text colours. The body buttons are left out, unlike the background routine.
     ''' </summary>
-    Private Sub aufv(ByVal newColor As Color)
+    Private Sub F배경글씨색변경(ByVal newColor As Color)
         pn콘트롤탑.ForeColor = newColor
         pn콘트롤바틈.ForeColor = newColor
         bt대화.ForeColor = newColor
@@ -262,7 +262,7 @@ Partial Public Class XMEMO_editNew
         aufy(True, False)
     End Sub
 
-    Private Sub auga(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 창크기변경(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(20568) Then Return
         ' Setting other forms' WindowState raises their own resize events. The shared config flag
         ' makes those nested calls return at once.
@@ -325,7 +325,7 @@ Partial Public Class XMEMO_editNew
         dd.FullOpen = True '원색바탕전체사용
         dd.AnyColor = True '사용자색깔사용가능
         If dd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            aufu(dd.Color)
+            F바닥셋팅색변경(dd.Color)
             aufy(True, False)
         End If
     End Sub
@@ -335,10 +335,10 @@ Partial Public Class XMEMO_editNew
         dd.FullOpen = True '원색바탕전체사용
         dd.AnyColor = True '사용자색깔사용가능
         If dd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' The colour is stored first, then aufu is applied again with the body's current
+            ' The colour is stored first, then F바닥셋팅색변경 is applied again with the body's current
             ' colour, so only parts that read the stored setting can change.
             util.cfg(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812120), util.F컬러문자열생성(dd.Color))
-            aufu(tb본문.BackColor)
+            F바닥셋팅색변경(tb본문.BackColor)
             aufy(True, False)
         End If
     End Sub
@@ -349,7 +349,7 @@ Partial Public Class XMEMO_editNew
         dd.FullOpen = True '원색바탕전체사용
         dd.AnyColor = True '사용자색깔사용가능
         If dd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            aufv(dd.Color)
+            F배경글씨색변경(dd.Color)
             aufy(True, False)
         End If
     End Sub

@@ -9,7 +9,7 @@ Partial Public Class XORDER
     Private auul As Boolean
     Private auum As Boolean
 #End Region
-    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Resetting the window state first makes Height, Width, Top and Left report the normal
         ' bounds rather than maximized or minimized ones.
         Me.WindowState = System.Windows.Forms.FormWindowState.Normal

@@ -12,7 +12,7 @@ Partial Public Class XORDER
     Private autm As String
     Private autn As String
     ''' <summary>
-    ''' autv becomes True only after the first F목록 call in Load, immediately before F미수재고검색 runs, so
+    ''' autv becomes True only after the first auur call in Load, immediately before auuv runs, so
     ''' it stays False during that first listing.
     ''' </summary>
     Private autv As Boolean
@@ -26,10 +26,10 @@ Partial Public Class XORDER
     Private auua As fp유틸
 
     ''' <summary>
-    ''' Load must define both grids' columns before F목록 fills them, and it starts the timer only at
+    ''' Load must define both grids' columns before auur fills them, and it starts the timer only at
     ''' the very end, once everything is set up.
     ''' </summary>
-    Private Sub XORDER_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub XORDER_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
 
         ' Both dates come from config.x가상시계 rather than the system clock. dt1 is rebuilt from the
@@ -175,17 +175,17 @@ Partial Public Class XORDER
         ctm거래처수정.Enabled = BooIF(Me.WORK = 2, True, False) AndAlso BooIF(cfg숫자(CustomStr(27574), CustomStr(27588), "") = 1, True, False)
 
 
-        ' The required order is to select a sort entry, list with F목록, raise autv, and then run
-        ' F미수재고검색 with the Load arguments.
+        ' The required order is to select a sort entry, list with auur, raise autv, and then run
+        ' auuv with the Load arguments.
         Me.cb정렬.SelectedIndex = 0
-        Me.F목록()
+        Me.auur()
         Me.autv = True
-        Me.F미수재고검색(sender, e)
+        Me.auuv(sender, e)
         Me.bt인쇄.Text = CustomStr(27594) & Me.autm & CustomStr(27606)
 
-        ' F온라인주문신청지정 is called once directly here, before the timer starts, so the first
+        ' tm온라인주문신청_Tick is called once directly here, before the timer starts, so the first
         ' online-order check happens during Load instead of on a tick.
-        Me.F온라인주문신청지정(sender, e)
+        Me.tm온라인주문신청_Tick(sender, e)
 
         tm온라인주문신청.Start()
     End Sub

@@ -117,12 +117,11 @@ Partial Public Class XORDER
 
     End Sub
 
-    Private Sub auvg(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub auvg(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyCode
             Case Keys.Escape
-                ' Escape closes the form; this handler has no Handles clause here and must be
-                ' attached elsewhere to run.
+                ' Escape closes the form (KeyPreview lets the form see the key first).
                 Me.Close()
                 Exit Sub
         End Select

@@ -26,7 +26,7 @@ Partial Public Class XORDER
     Private fG As fp유틸
     Private fS As fp유틸
     ''' <summary>
-    ''' Item rows filled by 품목조회 and summed by FpGTITS_EnterCellX.
+    ''' Item rows filled by auut and summed by auvu.
     ''' </summary>
     Private tbl품목 As DataTable
     ''' <summary>
@@ -98,7 +98,7 @@ Partial Public Class XORDER
         bt매출등록.Enabled = ck건별조회.Checked
         ' Keeps the panel at least 50 pixels high, so a collapsed panel becomes visible again.
         If Panel1.Height < 50 Then Panel1.Height = 50
-        bt조회_Click(sender, e)
+        auuv(sender, e)
     End Sub
 
     Private Sub FpGTIT_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles FpGTIT.ButtonClicked
@@ -156,7 +156,7 @@ Partial Public Class XORDER
         ' The 발주번호 text is converted to Integer, so it must be numeric; the number is pasted
         ' directly into the query as the key.
         misu = FpGTITS.Cells(R1, fG.pos("발주번호", True, True)).Text
-        ' Only rows whose 출하번호 begins with "O" are looked up and passed on to 수금.
+        ' Only rows whose 출하번호 begins with "O" are looked up and passed on to auus.
         If aK = "O" Then
             Dim conn As New System.Data.OleDb.OleDbConnection(ConnStr)
             Dim sSql As String
@@ -178,7 +178,7 @@ Partial Public Class XORDER
                     mRow.Item("미수") = "Y"
                     mda.Update(mTbl)
                 End If
-                Call 수금(R1, NullToStr(mRow.Item("발주현황")))
+                Call auus(R1, NullToStr(mRow.Item("발주현황")))
                 mRow = Nothing
             End If
 
@@ -187,19 +187,19 @@ Partial Public Class XORDER
     End Sub
 
     Private Sub FpGTIT_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles FpGTIT.EnterCell
-        Call FpGTITS_EnterCellX()
+        Call auvu()
     End Sub
     ''' <summary>
     ''' Loads the items of the active row's order and writes their summary back into that row.
     ''' </summary>
-    Private Sub FpGTITS_EnterCellX()
+    Private Sub auvu()
         If FpGTITS.RowCount = 0 Then Exit Sub
         Dim sNo, nRow As String
         Dim nEnqty, nQty, nSales As Decimal
         Dim R, R1 As Integer
         R = FpGTITS.ActiveRowIndex
         sNo = FpGTITS.Cells(R, fG.pos("발주번호", True, True)).Text
-        품목조회(sNo)
+        auut(sNo)
         ' Example: three items with EnQty 2, 3 and 5 give 10. The first item's name followed by "
         ' 외" becomes the row label.
         For R1 = 0 To tbl품목.DefaultView.Count - 1
@@ -264,8 +264,8 @@ Partial Public Class XORDER
 
 
                 If MsgBox("온라인 신착건이 발생했습니다. 조회하시겠습니까?", vbYesNo, "알림") = vbYes Then
-                    주문조회()
-                    품목조회("")
+                    auur()
+                    auut("")
                 End If
                 ' Shows at most one prompt per tick, for the first unmatched company in name
                 ' order.
@@ -322,7 +322,7 @@ Partial Public Class XORDER
                     sQTY.Add(QTY)
                     sSTOCK.Add(CNT)
                     ' Only detail-grid selections record item codes, and those codes send the
-                    ' selection to F전표처리 further down.
+                    ' selection to auvz further down.
                     sCode.Add(fpS.Cells(L, fS.pos("코드", True, True)).Text)
                 End If
             Next
@@ -346,7 +346,7 @@ Partial Public Class XORDER
         If sCode.Count > 0 Then
             ' The flag is True when only some of the detail rows are ticked, for example 3 of 5,
             ' and False when every row is ticked.
-            F전표처리(sDate, sDate1, sQTY, sSTOCK, sCode, BooIF(fpS.RowCount <> sCode.Count, True, False), nV)
+            auvz(sDate, sDate1, sQTY, sSTOCK, sCode, BooIF(fpS.RowCount <> sCode.Count, True, False), nV)
             Exit Sub
         End If
 
@@ -393,8 +393,8 @@ Partial Public Class XORDER
                     주문처 = NullToStr(xRS.Item("주문처"))
                     성공 = False
                     '---------------------------------------------------------------------------------------------
-                    매출등록(conn, Adate, iREC, 성공, 거래처, 주문처, False, nV)
-                    ' nOK counts only the bookings that 매출등록 reports as successful, and this count
+                    auwa(conn, Adate, iREC, 성공, 거래처, 주문처, False, nV)
+                    ' nOK counts only the bookings that auwa reports as successful, and this count
                     ' appears in the final message.
                     If 성공 Then
                         nOK += 1

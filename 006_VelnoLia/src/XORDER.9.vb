@@ -61,7 +61,7 @@ Partial Public Class XORDER
         ' When no XORDERS row matches, nothing is written, but the message below still reports the
         ' patient count.
         If auuj.Rows.Count > 0 Then
-            auvy(conn)
+            FpGTITS_전표(conn)
             auud = conn.CreateCommand
             ' Values are concatenated into the SQL here rather than bound. The header is looked up
             ' with INOUTKIND 21, this supplier and the online order number.
@@ -88,9 +88,9 @@ Partial Public Class XORDER
         ' Reports patientIds.Count, not appliedCount, so the number shown is the number of
         ' patients passed in.
         MsgBox(CStr(patientIds.Count) & "건을 온라인수주적용")
-        ' auvq is called with a new Object and empty EventArgs as its sender arguments after the
+        ' ck건별조회_CheckedChanged is called with a new Object and empty EventArgs as its sender arguments after the
         ' connection is closed.
-        auvq(New Object, New EventArgs)
+        ck건별조회_CheckedChanged(New Object, New EventArgs)
         Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>

@@ -126,7 +126,7 @@ Partial Public Class XVAT
     ''' then the checked tab hides its own set. If no listed tab is checked, as with the all tab,
     ''' everything stays shown.
     ''' </summary>
-    Private Sub avkk()
+    Private Sub sbRadioCheck()
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21080) Then
             Return
         End If

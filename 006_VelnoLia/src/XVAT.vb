@@ -125,21 +125,21 @@ Partial Public Class XVAT
     ''' A class-level Dim is Private to XVAT. Every name in the list is String and starts as
     ''' Nothing, not as an empty string.
     ''' </summary>
-    Dim mText1, mText2, mText3, mText4, mText5, mText6, mText7 As String
+    Dim lineDate, mText2, mText3, mText4, mText5, mText6, mText7 As String
     ''' <summary>
     ''' All seven are Integer and start at 0.
     ''' </summary>
-    Dim mNum1, mNum2, mNum3, mNum4, mNum5, mNum6, mNum7 As Integer
+    Dim avhp, avhq, avhr, aviw, avix, mNum6, mNum7 As Integer
     ''' <summary>
     ''' Decimal fields start at 0D. Decimal holds amounts exactly, without binary floating-point
     ''' rounding.
     ''' </summary>
-    Dim mAmount1, mAmount2, mAmount3, mAmount4, mAmount5 As Decimal
+    Dim avjg, avjh, lineUnitPrice, lineSupplyAmount, lineTaxAmount As Decimal
     Dim mNum8, mNum9, mNum10, mNum11 As Integer
     Dim mText8, mText9, mText10, mText11, mText12 As String
     Dim mText13, mText14 As String
     Dim mText15 As String
-    Dim mFlag1 As Boolean
+    Dim avik As Boolean = True
     ''' <summary>
     ''' The empty parentheses declare arrays with no size. Both hold Nothing until an array is
     ''' assigned or ReDim gives them bounds.
@@ -154,7 +154,7 @@ Partial Public Class XVAT
     ''' Private list that starts as Nothing, separate from the Public list above it.
     ''' </summary>
     Dim mList1 As System.Collections.ArrayList
-    Dim mAmount6, mAmount7 As Decimal
+    Dim lineTotalAmount, mAmount7 As Decimal
     Dim mNum21, mNum22 As Integer
     ''' <summary>
     ''' Point is a structure, so this field holds (0, 0) from the start, never Nothing.

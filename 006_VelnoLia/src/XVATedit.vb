@@ -4,6 +4,10 @@ Option Explicit On
 Partial Public Class XVATedit
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Dim avrl As Integer
     Dim avrm As String
 

@@ -178,7 +178,7 @@ Partial Public Class Tio전표찾기
 
     End Sub
 
-    Private Sub Tio전표찾기_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tio전표찾기_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
 
         ' Lowers the shared modal-window count by one each time the form closes.
         config.x모달창카운트 -= 1

@@ -12,27 +12,27 @@ Partial Public Class DB등록
 	''' Holds the 거래처 rows that match both the customer code and the business number shown on the
 	''' form.
 	''' </summary>
-	Dim dlx As DataTable
+	Dim table As DataTable
 	''' <summary>
 	''' Set to True only at the end of l거래처정보세팅, after every field has been filled.
 	''' </summary>
-	Dim dly As Boolean
+	Dim g_init As Boolean
 	''' <summary>
-	''' dlz, dma, dmb and dmc hold the tracked TextBox, ComboBox, NumericUpDown and DateTimePicker
+	''' arrID, arrCB, arrNUD and arrDTP hold the tracked TextBox, ComboBox, NumericUpDown and DateTimePicker
 	''' controls.
 	''' </summary>
-	Dim dlz As ArrayList
-	Dim dma As ArrayList
-	Dim dmb As ArrayList
-	Dim dmc As ArrayList
+	Dim arrID As New ArrayList
+	Dim arrCB As New ArrayList
+	Dim arrNUD As New ArrayList
+	Dim arrDTP As New ArrayList
 	''' <summary>
-	''' dmd, dme, dmf and dmg hold the earlier values of those controls, at the same indexes. Each
+	''' g_arrOri_IDs, g_arrOri_cb, g_arrOri_nud and g_arrOri_dtp hold the earlier values of those controls, at the same indexes. Each
 	''' pair must be the same length, or the comparison loops index past the end.
 	''' </summary>
-	Dim dmd As ArrayList
-	Dim dme As ArrayList
-	Dim dmf As ArrayList
-	Dim dmg As ArrayList
+	Dim g_arrOri_IDs As ArrayList
+	Dim g_arrOri_cb As ArrayList
+	Dim g_arrOri_nud As ArrayList
+	Dim g_arrOri_dtp As ArrayList
 
 	''' <summary>
 	''' Compares each tracked control with its saved value and builds one change string. For
@@ -41,26 +41,26 @@ Partial Public Class DB등록
 	Private Sub 수정전표기록(ByVal a As OleDbConnection)
 		Dim i As Integer, s As String = ""
 
-		For i = 0 To dlz.Count - 1
-			If dmd(i) <> CType(dlz(i), TextBox).Text Then
-				s &= "" & CType(dlz(i), TextBox).Name & " " & dmd(i) & " → " & CType(dlz(i), TextBox).Text & ","
+		For i = 0 To arrID.Count - 1
+			If g_arrOri_IDs(i) <> CType(arrID(i), TextBox).Text Then
+				s &= "" & CType(arrID(i), TextBox).Name & " " & g_arrOri_IDs(i) & " → " & CType(arrID(i), TextBox).Text & ","
 			End If
 		Next
-		For i = 0 To dma.Count - 1
-			If dme(i) <> CType(dma(i), ComboBox).Text Then
-				s &= "" & CType(dma(i), ComboBox).Name & " " & dme(i) & " → " & CType(dma(i), ComboBox).Text & ","
+		For i = 0 To arrCB.Count - 1
+			If g_arrOri_cb(i) <> CType(arrCB(i), ComboBox).Text Then
+				s &= "" & CType(arrCB(i), ComboBox).Name & " " & g_arrOri_cb(i) & " → " & CType(arrCB(i), ComboBox).Text & ","
 			End If
 		Next
-		For i = 0 To dmb.Count - 1
-			If dmf(i) <> CType(dmb(i), NumericUpDown).Value Then
-				s &= "" & CType(dmb(i), NumericUpDown).Name & " " & dmf(i) & " → " & CType(dmb(i), NumericUpDown).Value & ","
+		For i = 0 To arrNUD.Count - 1
+			If g_arrOri_nud(i) <> CType(arrNUD(i), NumericUpDown).Value Then
+				s &= "" & CType(arrNUD(i), NumericUpDown).Name & " " & g_arrOri_nud(i) & " → " & CType(arrNUD(i), NumericUpDown).Value & ","
 			End If
 		Next
-		For i = 0 To dmc.Count - 1
+		For i = 0 To arrDTP.Count - 1
 			' Dates are compared as util.DTOC text, so the saved values must be stored in that
 			' same text form.
-			If dmg(i) <> util.DTOC(CType(dmc(i), DateTimePicker).Value) Then
-				s &= "" & CType(dmc(i), DateTimePicker).Name & " " & dmg(i) & " → " & util.DTOC(CType(dmc(i), DateTimePicker).Value) & ","
+			If g_arrOri_dtp(i) <> util.DTOC(CType(arrDTP(i), DateTimePicker).Value) Then
+				s &= "" & CType(arrDTP(i), DateTimePicker).Name & " " & g_arrOri_dtp(i) & " → " & util.DTOC(CType(arrDTP(i), DateTimePicker).Value) & ","
 			End If
 		Next
 
@@ -184,13 +184,13 @@ Partial Public Class DB등록
 		b = New OleDbDataAdapter(s, a)
 		b.SelectCommand.Parameters.AddWithValue("@거래처코드", CStr(p거래처코드) & "")
 		b.SelectCommand.Parameters.AddWithValue("@사업자번호", tb거래처사업번호.Text)
-		dlx = New DataTable
-		b.Fill(dlx)
+		table = New DataTable
+		b.Fill(table)
 		' The connection is closed after the fill, so callers that use a again must reopen it.
 		a.Close()
 
-		For dll = 0 To dlx.Rows.Count - 1
-			With dlx.Rows(dll)
+		For dll = 0 To table.Rows.Count - 1
+			With table.Rows(dll)
 				' dlr is already upper-cased. The row's DB명 is trimmed and upper-cased, so the
 				' match ignores case.
 				If dlr = NullToStr(.Item("DB명")).Trim.ToUpper Then
@@ -219,8 +219,8 @@ Partial Public Class DB등록
 
 		' When no row matched the web database, the first row is shown instead. This path leaves
 		' 승인자 and the letter case untouched.
-		If dlp = 0 And dlx.Rows.Count > 0 Then
-			With dlx.Rows(0)
+		If dlp = 0 And table.Rows.Count > 0 Then
+			With table.Rows(0)
 				cb호스팅DB서버.Text = NullToStr(.Item("DB서버"))
 				dlp = .Item("연번")
 				tb호스팅DB이름.Text = NullToStr(.Item("DB명"))
@@ -241,11 +241,11 @@ Partial Public Class DB등록
 			End With
 		End If
 
-		gbDB호스팅정보.Text = "[ " + dlp.ToString + " ] DB호스팅정보 " + "( " + dlx.Rows.Count.ToString + " 건 )"
+		gbDB호스팅정보.Text = "[ " + dlp.ToString + " ] DB호스팅정보 " + "( " + table.Rows.Count.ToString + " 건 )"
 
 		' Set before the refresh handlers run, which are then called directly with placeholder
 		' arguments.
-		dly = True
+		g_init = True
 
 		웹정보표시갱신(New Object, New System.EventArgs)
 		호스팅정보표시갱신(New Object, New System.EventArgs)
@@ -254,11 +254,11 @@ Partial Public Class DB등록
 	End Sub
 
 	Private Sub cb전표구분_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt구분찾기.Click
-		Dim id As Integer = ILUTIL.GURMENU_DB등록(dlm)
+		Dim id As Integer = ILUTIL.GURMENU_DB등록(m회사구분)
 		' A return value of 10 from the menu means nothing was chosen, so the current 구분 stays as
 		' it is.
 		If id = 10 Then MsgBox("선택하지 않았습니다", MsgBoxStyle.Information, "알림") : Exit Sub
-		dlm = id
+		m회사구분 = id
 		' dlm keeps the chosen index, and the text box shows the matching config.GURARR entry.
 		tb구분.Text = config.GURARR(id)
 	End Sub

@@ -166,10 +166,10 @@ Partial Public Class Desk통화관리창
         g실시간콜인지 = False
         If AxLGUBaseOpenApi1.IsConnected = True Then
             Call CtiConnect()
-        ElseIf ctichecking = False Then
+        ElseIf ctichecking중 = False Then
             ctithread = New System.Threading.Thread(AddressOf CtiChecking)
             ctithread.Start()
-            ctichecking = True
+            ctichecking중 = True
 
         End If
 

@@ -10,7 +10,7 @@ Partial Public Class 입출고검수
     ''' whole call do nothing. skipFirstChar chooses the handler that strips a leading character
     ''' from each reading.
     ''' </summary>
-    Private Sub OpenSerialPort(ByVal port As SerialPort, ByVal portName As String, ByVal skipFirstChar As Boolean)
+    Private Sub Scanner바코드(ByVal port As SerialPort, ByVal portName As String, ByVal skipFirstChar As Boolean)
         If portName.Length > 0 Then
             ' Because port is passed ByVal, the new SerialPort made here replaces only the local
             ' reference; the settings, Open and handler below all apply to that new instance.
@@ -75,18 +75,18 @@ Partial Public Class 입출고검수
 
     ''' <summary>
     ''' DataReceived runs on a worker thread, so the text is marshalled to the UI thread before it
-    ''' touches awpl. Invoke waits for the UI thread to run the call, so the calling handler does
-    ''' not discard the buffer until the text is set and awqg has returned.
+    ''' touches tb바코드. Invoke waits for the UI thread to run the call, so the calling handler does
+    ''' not discard the buffer until the text is set and 바코드인식 has returned.
     ''' </summary>
     Private Sub SetReceivedText(ByVal text As String)
-        If awpl.InvokeRequired Then
+        If tb바코드.InvokeRequired Then
             Dim callback As New SetTextCallback(AddressOf SetReceivedText)
             ' Runs this method again on the UI thread, where InvokeRequired is false and the Else
             ' branch runs.
             Me.Invoke(callback, New Object() {text})
         Else
-            awpl.Text = text
-            awqg()
+            tb바코드.Text = text
+            바코드인식()
         End If
     End Sub
 End Class

@@ -61,7 +61,7 @@ Partial Public Class 입출고검수
             End Try
         End If
     End Sub
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         If IO.File.Exists(Application.StartupPath & "\SetInfo.ini") = True Then
             CloseScanner(MySerial1, modCommon.SetInfo.Scanner1Port)
             CloseScanner(MySerial2, modCommon.SetInfo.Scanner2Port)
@@ -73,7 +73,7 @@ Partial Public Class 입출고검수
     ''' characters per grid column width. The text is padded to 100 characters, and positions
     ''' 101-103 hold Y/N for the three check boxes.
     ''' </summary>
-    Private Sub 입출고검수_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub 입출고검수_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If True Then
             Dim ps As String
             Dim I As Integer
@@ -109,7 +109,7 @@ Partial Public Class 입출고검수
     ''' Opens the configured scanners, sets up the grid, and then unpacks the settings string in the
     ''' layout written by FormClosing.
     ''' </summary>
-    Private Sub 입출고검수_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 입출고검수_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim pi지점명 As Integer
         Dim I As Integer
         If True Then

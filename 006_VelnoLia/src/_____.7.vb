@@ -13,7 +13,7 @@ Partial Public Class 입출고검수
     Private 검수수정됨 As Boolean
     Private 전송바코드 As String
     ''' <summary>
-    ''' Holds one DataTable per loaded order, filled by SearchBarcode1 at index n; the arrays below
+    ''' Holds one DataTable per loaded order, filled by 제품화면표시 at index n; the arrays below
     ''' are parallel to it and are all indexed by the same order number n.
     ''' </summary>
     Private tt() As DataTable
@@ -36,7 +36,7 @@ Partial Public Class 입출고검수
     ''' Loads the items of order n into the grid; n = 0 starts a fresh list, and any higher n
     ''' appends its rows below the rows already shown.
     ''' </summary>
-    Private Sub SearchBarcode1(ByVal i입출검수 As OleDbConnection, Optional ByVal n As Integer = 0)
+    Private Sub 제품화면표시(ByVal i입출검수 As OleDbConnection, ByVal n As Integer)
         sSQL = "SELECT Prounit, PROCode,SMCode, prono,MDQty, MD.SCCODE, SCGUBUN  " & _
                "FROM IL88_MASTER AS MA INNER JOIN IL89_MODEL AS MD ON " & _
             "(MA.RECCOUNT = MD.RECCOUNT AND MA.WRECNO = MD.WRECNO " & _
@@ -158,7 +158,7 @@ Partial Public Class 입출고검수
     ''' Matches the scanned text against the product barcode (column 2) or the cart barcode (column
     ''' 11), then adds to that row's count and recalculates the totals.
     ''' </summary>
-    Private Sub SearchBarcodeTo()
+    Private Sub 주문검색()
         If lstItem.RowCount = 0 Then Exit Sub
 
         Dim iRecNo As Integer = -1
@@ -267,7 +267,7 @@ Partial Public Class 입출고검수
     ''' Treats the text in the barcode box as a typed quantity and sets it as the active row's
     ''' count, replacing the old count rather than adding to it.
     ''' </summary>
-    Private Sub ActiveScan()
+    Private Sub 제품취소()
         Dim cIdx As Integer = lstItem.ActiveRowIndex
 
         If lstItem.RowCount = 0 Then Exit Sub
@@ -492,7 +492,7 @@ Partial Public Class 입출고검수
             If i거래전표자동입출고의뢰 Or is위탁여부 Then
                 위탁검수처리(conn, i)
             Else
-                검수처리(conn, i)
+                F전표상세입력(conn, i)
             End If
         Next
         conn.Close()

@@ -5,4 +5,5 @@ Partial Class Desk통화관리창
     Private Shared Function ENV(ByVal n As Integer) As String
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
+    Private Shared ReadOnly dn_path As String = HiddenRuntime.eaFkVdCf4("dn_path")
 End Class

@@ -1,4 +1,7 @@
 Partial Public Class 전체결제금액
+  Public Sub New()
+      InitializeComponent()
+  End Sub
   Public Sub Init총결제금액(ByVal 총금액 As Long)
     txt결제액.result = 총금액
   End Sub

@@ -22,4 +22,6 @@ Partial Class Desk서비스메신저
             Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
+    Private Shared ReadOnly hrn As String = HiddenRuntime.eaFkVdCf4("hrn")
+    Private Shared ReadOnly Host시리얼 As String = HiddenRuntime.eaFkVdCf4("Host시리얼")
 End Class

@@ -205,7 +205,7 @@ Partial Public Class Desk서비스메신저
                 ' After a confirmed edit cancel, the grid is reloaded and auto refresh is switched
                 ' back on.
                 fs화면모드(True)
-                fs목록조회()
+                새로고침()
                 ck자동갱신.Checked = True
                 Exit Sub
             End If
@@ -217,7 +217,7 @@ Partial Public Class Desk서비스메신저
                     Dim SQL As String = "delete from Dr_메신저 where id=" & gy사번
                     BOOL = UtilWebService.NoneQryHome(SQL, "")
                     fs화면모드(True)
-                    fs목록조회()
+                    새로고침()
                     ck자동갱신.Checked = True
                     ' Only the auxiliary window reports the change through is보조메신저_저장OK.
                     If is보조창모드 = False Then Exit Sub
@@ -255,7 +255,7 @@ Partial Public Class Desk서비스메신저
         bt수정.Visible = a1일반
         bt공지쓰기.Visible = a1일반
         ctm삭제.Visible = a1일반
-        그룹박스_수정상태(Not a1일반)
+        fs수정적용Btn토글(Not a1일반)
         bt저장.Visible = Not a1일반
         If a1일반 Then
             bt종료.Text = "창닫기"
@@ -332,7 +332,7 @@ Partial Public Class Desk서비스메신저
     ''' the flag labels by making their text transparent, restores the default button colors and
     ''' empties the input fields. 답변 and 휴대폰 are set to "-" instead of "".
     ''' </summary>
-    Private Sub fs초기화()
+    Private Sub F입력창초기화()
 
         OCommMsgBank.set초기화("초기화")
 

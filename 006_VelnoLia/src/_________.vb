@@ -24,7 +24,7 @@ Partial Public Class Desk통화관리창
     ''' timer. Command results carrying PHONESTATUS go to jjl, and network and command errors are
     ''' written to the log box.
     ''' </summary>
-    Private Sub j폼로드(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub j폼로드(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         CheckForIllegalCrossThreadCalls = False
 
@@ -171,14 +171,14 @@ Partial Public Class Desk통화관리창
 
     Private Sub jin()
         AddHandler AxLGUBaseOpenApi1.SendNetworkErrorEvent, AddressOf j네트워크오류
-        AddHandler AxLGUBaseOpenApi1.SendEtcEvent, AddressOf jis
+        AddHandler AxLGUBaseOpenApi1.SendEtcEvent, AddressOf 전화바구니_SendEtcEvent
         AddHandler AxLGUBaseOpenApi1.SendLoginResultEvent, AddressOf j로그인결과
-        AddHandler AxLGUBaseOpenApi1.SendChannelListEvent, AddressOf jiu
-        AddHandler AxLGUBaseOpenApi1.SendRingEvent, AddressOf jit
+        AddHandler AxLGUBaseOpenApi1.SendChannelListEvent, AddressOf 전화바구니_SendChannelList
+        AddHandler AxLGUBaseOpenApi1.SendRingEvent, AddressOf 전화바구니_SendRingEvent
         AddHandler AxLGUBaseOpenApi1.SendCmdErrorEvent, AddressOf j명령오류
-        AddHandler AxLGUBaseOpenApi1.SendChannelOutEvent, AddressOf jix
+        AddHandler AxLGUBaseOpenApi1.SendChannelOutEvent, AddressOf 전화바구니_SendChannelOutEvent
         AddHandler AxLGUBaseOpenApi1.SendCommandResultEvent, AddressOf j명령결과
-        AddHandler AxLGUBaseOpenApi1.SendSMSEvent, AddressOf jiv
+        AddHandler AxLGUBaseOpenApi1.SendSMSEvent, AddressOf 전화바구니_SendSMSEvent
     End Sub
 
 
@@ -195,7 +195,7 @@ Partial Public Class Desk통화관리창
         ' Login Result가 ACCEPT 인경우 로그인 유지
         If (drAT("ACCEPT", mbstrResult, False) > 0) Then
             ctm로그인접속.Enabled = True
-            j로그인접속(eventSender, New EventArgs)
+            ctm로그인접속_Click(eventSender, New EventArgs)
         ElseIf (drAT("TRUNKNAME", mbstrResult, False) > 0) Then
 
         Else

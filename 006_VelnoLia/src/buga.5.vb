@@ -23,7 +23,7 @@ Partial Public Class BUGA
     ''' Fills the grid of form a with one row per joined master and detail row, keeps running sums,
     ''' then shows a. Nothing happens unless sjy.hasfn reports "전자계산서".
     ''' </summary>
-    Private Sub bet(ByVal a As frmPRINT)
+    Private Sub FORM인보이스(ByVal a As frmPRINT)
         Dim ad1 As OleDbDataAdapter
         Dim S_사업자번호 As String
         Dim dc As OleDbConnection

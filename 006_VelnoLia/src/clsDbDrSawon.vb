@@ -11,6 +11,11 @@ Imports System.Data.SqlClient
 Public Class clsDbDrSawon
     Inherits clsDb
 
+    ''' <summary>
+    ''' The staff table's name, set by the constructor.
+    ''' </summary>
+    Private XXX As String
+
     Public Sub New()
         MyBase.new()
         ' The table name stored here is what the one-argument DeleteRow passes to the base class.

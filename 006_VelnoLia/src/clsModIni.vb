@@ -30,6 +30,13 @@ Public Class clsModIni
     End Function
 
     Public Function ReadString(ByVal Section As String, ByVal Key As String) As String
+        Return ReadString(Section, Key, "")
+    End Function
+
+    ''' <summary>
+    ''' As above, but a missing file, section or key reads as DefaultValue.
+    ''' </summary>
+    Public Function ReadString(ByVal Section As String, ByVal Key As String, ByVal DefaultValue As String) As String
         Dim sName As String = ""
         Dim inSection As Boolean = False
         For Each sLine As String In ReadLines()
@@ -42,7 +49,7 @@ Public Class clsModIni
                 End If
             End If
         Next
-        Return ""
+        Return DefaultValue
     End Function
 
     ''' <summary>

@@ -905,7 +905,7 @@ Public Class clsPanme
     ''' </summary>
     Public ReadOnly Property GuraeJan() As Decimal
         Get
-            Return Me.dbDrGurae.JunJan(Me.dbDrGurae.Info(fn.CODE))
+            Return Me.dbDrGurae.JunJan(Me.dbDrGurae.Info()(fn.CODE))
         End Get
     End Property
 #Region "리스트 최근거래"

@@ -867,6 +867,13 @@ Module config
         자료 = 97
         협부 = 98
         본부 = 99
+        서고 = 1 ' first kind of the warehouse (서고) range, up to 지외
+        기기판매 = 40
+        기기반입 = 41
+        기기수리 = 42
+        서비스반납 = 43
+        수출거래 = 44
+        수출내역 = 45
 
     End Enum
 

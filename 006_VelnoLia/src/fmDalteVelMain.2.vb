@@ -39,7 +39,7 @@ Partial Public Class fmDalteVelMain
         End If
         Return False
     End Function
-    Private Sub fmDalteVelMain_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub fmDalteVelMain_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Clears the running flag that Load sets to True.
         xDR_POS작동중 = False
 
@@ -54,7 +54,7 @@ Partial Public Class fmDalteVelMain
     End Sub
 
 
-    Private Sub fmDalteVelMain_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub fmDalteVelMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "LormeLia 약국 POS 화면"
         xDR_POS작동중 = True
         ' SetInfo is rebuilt on every load, before CheckSetInfo reads FirstRun.

@@ -44,7 +44,7 @@ Partial Public Class fmDalteVelMain
     ''' Keyboard shortcuts for the entry box: each handled key runs one command and sets Handled so
     ''' the key does no default work in the box; keys not listed fall through to the Else branch.
     ''' </summary>
-    Private Sub tbItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tbItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tbItem.KeyDown
 
         Select Case e.KeyCode
 

@@ -294,7 +294,7 @@ Partial Public Class fmDalteVelMain
     End Function
 
 
-    Private Sub fmDalteVelMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub fmDalteVelMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Dim i As Integer
         ' Columns from index 28 onward are always hidden. The customer grid hides the same range,
         ' so both grids can show only the first 28 columns.

@@ -231,7 +231,7 @@ Partial Public Class fmInfoGurae
     ''' <summary>
     ''' Puts the cursor in the name field, the only value savekey requires.
     ''' </summary>
-    Private Sub fmInfoGurae_Shown(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub fmInfoGurae_Shown(ByVal a As System.Object, ByVal b As System.EventArgs) Handles MyBase.Shown
         tbName.Focus()
     End Sub
 End Class

@@ -43,13 +43,13 @@ Public Class fmMagam
             ' KLoad runs only while is연결상태2015 is False, and a return code of 0 or more sets it,
             ' so later prints reuse the loaded driver. A negative code or an exception leaves it
             ' False, and the next print tries again.
-            If Not is연결상태2015 Then
+            If Not KiccDLL.is연결상태2015 Then
                 Try
                     ' The stored port setting is passed plus one, so a setting of 0 opens port 1.
                     ' The speed setting is passed through xKICCBaud.
                     xReturnCode = KLoad(cfg숫자("적립.KICC포트", "", "") + 1, xKICCBaud(cfg숫자("적립.KICC속도", "", "")), xASBA00)
                     If xReturnCode >= 0 Then
-                        is연결상태2015 = True
+                        KiccDLL.is연결상태2015 = True
                     Else
                         MsgBox("프린터 드라이버 load 에러 = " & CStr(xReturnCode), MsgBoxStyle.Critical, "프린터 초기화 에러")
                         Exit Sub

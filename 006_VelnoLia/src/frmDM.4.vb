@@ -4,7 +4,7 @@ Imports FarPoint.Win.Spread.Model
 Partial Public Class frmDM
     Inherits System.Windows.Forms.Form
 
-    Private Sub Loading(ByVal sql As String)
+    Private Sub disp_spread(ByVal sql As String)
 
         ' A True result from e6EgGHlmH(6884) ends the load before any query runs. bt인쇄 stops on a
         ' False result from its own call, so the two checks work in opposite directions.

@@ -345,7 +345,7 @@ Partial Public Class frmDM
 #End Region
 
 #Region "종료|도움말|엑셀파일|"
-    Private Sub Form_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Form_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyCode
             ' Escape closes the form.

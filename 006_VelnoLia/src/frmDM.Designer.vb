@@ -113,8 +113,8 @@ Partial Class frmDM
     Private mAddress As String
     Private mReceiver As String
     Private mSender As String
-    Private mColumnWidths() As Integer
-    Private mRowHeights() As Integer
+    Private pcw() As Integer
+    Private pcv() As Integer
     Private mLabelText As String
     Private mImagePath As String
     Private mPrinterName As String
@@ -135,6 +135,6 @@ Partial Class frmDM
     Private mLoaded As Boolean
     Private mChanged As Boolean
     Private mFpUtil1 As fp유틸
-    Private mFpUtil2 As fp유틸
-    Private mFpUtil3 As fp유틸
+    Private pds As fp유틸
+    Private pdt As fp유틸
 End Class

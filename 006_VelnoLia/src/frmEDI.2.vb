@@ -97,7 +97,7 @@ Partial Public Class frmEDI
         End Try
     End Sub
 
-    Private Sub frmEDI_Closing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmEDI_Closing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         Me.WindowState = FormWindowState.Normal
 
@@ -132,7 +132,7 @@ Partial Public Class frmEDI
     End Sub
 
     Private Sub frmEDI_Load(ByVal sender As Object, _
-                                ByVal e As System.EventArgs)
+                                ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = "  외부전표 업로드"
 

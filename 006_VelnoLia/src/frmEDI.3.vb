@@ -21,6 +21,10 @@ Partial Public Class frmEDI
         Dim 전표순번 As Integer
         Dim BIIDAY, BMIN, ONo As Long
         Dim cmd As OleDbCommand
+        Dim PCode2, NowI_Code, 거래처No, 창고, 입고거래처코드, appPcode, NowCnt As Integer
+        Dim UnitCost, 수주단가_Pos, 수주금액_Pos, 부가세_Pos As Decimal
+        Dim 환산단위 As String
+        Dim 품목pCode As ArrayList
 
         ' One open connection is shared by 주요정보불러옴, ItemUT.ItemReadFast, ILUTIL.PriceConv and the
         ' VAT reads below, and both exit paths close it.

@@ -4,7 +4,7 @@ Partial Public Class frmEDI
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Worker thread created by pks to run pkc. pkd aborts it when the close/cancel button is in
+    ''' Worker thread created by pks to run EDI수주입고처리. pkd aborts it when the close/cancel button is in
     ''' its running state.
     ''' </summary>
     Dim phw As System.Threading.Thread
@@ -81,7 +81,7 @@ Partial Public Class frmEDI
 
 #Region "pkf [생성]"
     Private Sub pkf(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전표생성.Click
-        pky()
+        ExcelPurchase()
     End Sub
 #End Region
 
@@ -499,12 +499,12 @@ Partial Public Class frmEDI
 #Region "pks [실행]"
     Private Sub pks(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt새로고침.Click
         ' A run is refused with a message when pjj.pos returns an index above -1 for that column.
-        ' Otherwise the form switches to running and pkc starts on a new thread.
+        ' Otherwise the form switches to running and EDI수주입고처리 starts on a new thread.
         If pjj.pos(KeyLock.key.decrypt(927), False, False) > -1 Then MsgBox(KeyLock.key.decrypt(928)) : Exit Sub
 
         pko(True)
         pjm = False
-        phw = New System.Threading.Thread(AddressOf pkc)
+        phw = New System.Threading.Thread(AddressOf EDI수주입고처리)
         phw.Start()
     End Sub
 #End Region

@@ -53,6 +53,9 @@ Partial Public Class frmEDI
 		Dim nValue2 As Integer, nSet구분 As Integer
 
 		Dim con미션 As New OleDbConnection(config.HostTaxNewConnStr)
+		Dim s거래처 As String, s품명 As String, sIltxt As String = ""
+		Dim n신규번호 As Integer, nSpreadRow As Integer, n일수 As Integer, n판매수량 As Integer, n전표번호 As Integer, n계정구분 As Integer
+		Dim alOrderNo As New ArrayList
 
 		If ck효성CMS.Checked Then con미션.Open()
 

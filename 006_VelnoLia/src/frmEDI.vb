@@ -89,7 +89,7 @@ Partial Public Class frmEDI
     ''' An open OleDbDataReader keeps its connection busy, so xdr must be closed before another
     ''' command runs on the same connection.
     ''' </summary>
-    Dim xcm As OleDbCommand
+    Dim cmdEDI As OleDbCommand
     Dim xdr As OleDbDataReader
     ''' <summary>
     ''' Each DataTable has a matching DataView. A view filters and sorts its table's rows without
@@ -98,8 +98,8 @@ Partial Public Class frmEDI
     Dim dt거래처 As DataTable
     Dim dt품목 As DataTable
     Dim dt창고 As DataTable
-    Dim dv거래처 As DataView
-    Dim dv품목 As DataView
+    Dim 거래처Cache As DataView
+    Dim 품목코드Cache As DataView
     Dim dv창고 As DataView
     Dim xda As OleDbDataAdapter
     ''' <summary>
@@ -117,8 +117,8 @@ Partial Public Class frmEDI
     ''' Nothing until a list is created.
     ''' </summary>
     Dim 작성직원 As ArrayList
-    Dim mFp유틸 As Fp유틸
-    Dim sFp유틸 As Fp유틸
+    Dim ColInfo As Fp유틸
+    Dim colMap As Fp유틸
     Dim 미리등록적용 As Boolean
     Dim m미리등록처리 As Boolean
 

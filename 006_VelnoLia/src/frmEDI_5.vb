@@ -7,14 +7,14 @@ Partial Public Class frmEDI
 
     ''' <summary>
     ''' phw holds the background thread started after an Excel load; pit holds the issue-type code
-    ''' for the scanner row being converted; pjm is False when pkc runs on that thread after an
-    ''' Excel load and True when pkc runs directly after a scanner conversion.
+    ''' for the scanner row being converted; pjm is False when EDI수주입고처리 runs on that thread after an
+    ''' Excel load and True when EDI수주입고처리 runs directly after a scanner conversion.
     ''' </summary>
     Dim pit As Integer
 
     ''' <summary>
     ''' Loads an .xls file into the first sheet of Fp외부, keeps only that sheet, fixes column
-    ''' formats, then hands the rows to pkc on a new thread.
+    ''' formats, then hands the rows to EDI수주입고처리 on a new thread.
     ''' </summary>
     Private Sub bt엑셀불러오기_Click(sender As Object, e As EventArgs) Handles bt엑셀불러오기.Click
 #If OptSpeed = False Then
@@ -65,7 +65,7 @@ Partial Public Class frmEDI
             ' Excel-path value.
             pko(True)
             pjm = False
-            phw = New Thread(AddressOf pkc)
+            phw = New Thread(AddressOf EDI수주입고처리)
             phw.Start()
         End If
 #End If
@@ -74,7 +74,7 @@ Partial Public Class frmEDI
 
     ''' <summary>
     ''' Converts the handheld export sh0516.dat in XDIR into grid rows, one per valid line, then
-    ''' runs pkc synchronously.
+    ''' runs EDI수주입고처리 synchronously.
     ''' </summary>
     Private Sub bt핸디터미널변환_Click(sender As Object, e As EventArgs) Handles bt핸디터미널변환.Click
 #If OptSpeed = False Then
@@ -148,9 +148,9 @@ Partial Public Class frmEDI
             End With
         Next
         pjm = True
-        ' pkc runs here on the UI thread with pjm True, unlike the Excel path, so the wait cursor
+        ' EDI수주입고처리 runs here on the UI thread with pjm True, unlike the Excel path, so the wait cursor
         ' stays until it returns.
-        pkc()
+        EDI수주입고처리()
         Me.Cursor = Cursors.Arrow
 #End If
     End Sub

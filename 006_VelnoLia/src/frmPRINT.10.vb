@@ -470,12 +470,12 @@ L50:
     ''' F2 and F3 call the click handlers directly, and only while the matching button is enabled,
     ''' so a hotkey never runs what its button disallows. Escape closes the form.
     ''' </summary>
-    Private Sub frmPRINT_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmPRINT_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case System.Windows.Forms.Keys.F2
                 If bt즉시인쇄.Enabled = True Then bt즉시인쇄_Click(sender, e)
             Case System.Windows.Forms.Keys.F3
-                If bt미리보기.Enabled = True Then bt미리보기_Click(sender, e)
+                If bt미리보기.Enabled = True Then qip(sender, e)
             Case System.Windows.Forms.Keys.Escape
                 Me.Close()
         End Select

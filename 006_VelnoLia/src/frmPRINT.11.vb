@@ -112,7 +112,7 @@ Partial Public Class frmPRINT
         ' handler ends without printing or any message.
         If F.Trim <> "" OrElse util.DATAREAD문자("FAX번호선택", F) AndAlso F.Trim <> "" Then
             '2016-08-30        '선처리 오류 발생함
-            If ctm강제선긋기.Checked = False Then qjj()
+            If ctm강제선긋기.Checked = False Then ctm강제선긋기_et()
             qin(False, True, False, False)
             Dim p As frmPREVIEW
             ' The preview takes its orientation, centring and three margins from the menu state

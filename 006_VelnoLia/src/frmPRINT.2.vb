@@ -26,7 +26,7 @@ Partial Public Class frmPRINT
     ''' In 그대로찍기 mode nothing is saved on close; otherwise print settings are saved unless PDF
     ''' output is in progress.
     ''' </summary>
-    Private Sub frmPRINT_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmPRINT_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = FormWindowState.Normal
 
         If is그대로찍기모드 Then
@@ -49,7 +49,7 @@ Partial Public Class frmPRINT
     End Sub
 
 
-    Private Sub frmPRINT_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmPRINT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         F폼초기화()
 

@@ -100,7 +100,7 @@ Partial Public Class frmPRINT
 		End If
 		
 		' Quote setup runs before the window title and the font and layout string are applied.
-		If is견적서 Then F견적서초기설정()
+		If is견적서 Then F공급자프린트()
 		str제목 = str출력제목
 		For r = 0 To SubTitle.Length - 1
 			str제목 = str제목 & " * " & SubTitle(r)
@@ -155,7 +155,7 @@ Partial Public Class frmPRINT
 		
 		If SUBS(str환경폰트, 51, 1) = "1" Then
 			ctm셀내용길때두줄표현.Checked = True
-			F셀두줄표현설정()
+			qlc()
 		End If
 		
 		If SUBS(str환경폰트, 52, 1) = "1" Then
@@ -378,7 +378,7 @@ Fox:
 		
 		If cfg숫자("Global", "PrintRowHeader", "") = 1 Then ctm행번호.Checked = True
 		
-		If cfg숫자("Global", "PrintManualLines", "") = 1 Then ctm강제선긋기.Checked = True : F강제선긋기설정()
+		If cfg숫자("Global", "PrintManualLines", "") = 1 Then ctm강제선긋기.Checked = True : ctm강제선긋기_et()
 		
 		pi인쇄정보.ShowRowHeaders = ctm행번호.Checked
 		pi인쇄정보.ShowBorder = is외곽선 'is테두리값 之 조정 2000.01.20

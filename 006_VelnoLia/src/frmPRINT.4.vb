@@ -10,15 +10,6 @@ Partial Public Class frmPRINT
     ''' changing a toggle affects only the next job.
     ''' </summary>
     Friend WithEvents ctm행번호 As MenuItem
-    ''' <summary>
-    ''' qiv, qiy and qiz write Orientation, ShowRowHeaders and ShowColor into this object, so it
-    ''' must be assigned before any of those menu items can be clicked.
-    ''' </summary>
-    Dim qhp As FarPoint.Win.Spread.PrintInfo
-    ''' <summary>
-    ''' qin hands this list unchanged to ListDoc as al도장.
-    ''' </summary>
-    Dim qhs As ArrayList
 #End Region
 
 #Region "스프레드 Init"
@@ -197,7 +188,7 @@ Partial Public Class frmPRINT
         Me.qhj.nOutMargV = Me.qid
         Me.qhj.nOutMargH = Me.qie
         Me.qhj.nOutMargB = Me.qif
-        Me.qhj.al도장 = Me.qhs
+        Me.qhj.al도장 = Me.arr도장위치
 
         Me.qhj.is소제목공통폰트적용 = Me.is소제목공통폰트적용
 
@@ -441,7 +432,7 @@ Partial Public Class frmPRINT
     End Sub
 
     ''' <summary>
-    ''' Toggles orientation, mirrors it into qhp and calls qkb. qin and qis read the same menu state
+    ''' Toggles orientation, mirrors it into pi인쇄정보 and calls ev자동항목조정. qin and qis read the same menu state
     ''' when the job is built.
     ''' </summary>
     Private Sub qiv(ByVal sender As Object, ByVal e As EventArgs) Handles ctm가로인쇄.Click
@@ -451,11 +442,11 @@ Partial Public Class frmPRINT
             Me.ctm가로인쇄.Checked = True
         End If
         If Me.ctm가로인쇄.Checked Then
-            Me.qhp.Orientation = PrintOrientation.Landscape
+            Me.pi인쇄정보.Orientation = PrintOrientation.Landscape
         Else
-            Me.qhp.Orientation = PrintOrientation.Portrait
+            Me.pi인쇄정보.Orientation = PrintOrientation.Portrait
         End If
-        Me.qkb()
+        Me.ev자동항목조정()
     End Sub
     Private Sub qiw(ByVal sender As Object, ByVal e As EventArgs) Handles ctm가운데정렬인쇄.Click
         If Me.ctm가운데정렬인쇄.Checked Then
@@ -476,7 +467,7 @@ Partial Public Class frmPRINT
         End If
     End Sub
     ''' <summary>
-    ''' Saves 1 or 0 to config and applies the new state to qhp.ShowRowHeaders.
+    ''' Saves 1 or 0 to config and applies the new state to pi인쇄정보.ShowRowHeaders.
     ''' </summary>
     Private Sub qiy(ByVal sender As Object, ByVal e As EventArgs) Handles ctm행번호.Click
         If Me.ctm행번호.Checked Then
@@ -486,7 +477,7 @@ Partial Public Class frmPRINT
             util.cfg("행번호", 1)
             Me.ctm행번호.Checked = True
         End If
-        Me.qhp.ShowRowHeaders = Me.ctm행번호.Checked
+        Me.pi인쇄정보.ShowRowHeaders = Me.ctm행번호.Checked
     End Sub
     Private Sub qiz(ByVal sender As Object, ByVal e As EventArgs) Handles ctm컬러.Click
         If Me.ctm컬러.Checked Then
@@ -497,9 +488,9 @@ Partial Public Class frmPRINT
             util.cfg("인쇄컬러", 1)
             Me.ctm컬러.Checked = True
         End If
-        ' Colour is sent to qhp as 1 only when colour is checked and the mini printer is not in
+        ' Colour is sent to pi인쇄정보 as 1 only when colour is checked and the mini printer is not in
         ' use, so mini printer output is always monochrome.
-        Me.qhp.ShowColor = If(Me.ctm컬러.Checked AndAlso Me.is미니프린터 = False, 1, 0)
+        Me.pi인쇄정보.ShowColor = If(Me.ctm컬러.Checked AndAlso Me.is미니프린터 = False, 1, 0)
 
     End Sub
     ''' <summary>
@@ -547,7 +538,7 @@ Partial Public Class frmPRINT
 
     End Sub
     ''' <summary>
-    ''' Toggles auto-fit of columns and calls qkb. qin passes the state to ListDoc as autoShrink.
+    ''' Toggles auto-fit of columns and calls ev자동항목조정. qin passes the state to ListDoc as autoShrink.
     ''' </summary>
     Private Sub qjf(ByVal sender As Object, ByVal e As EventArgs) Handles ctm자동항목조정.Click
         If Me.ctm자동항목조정.Checked Then
@@ -555,7 +546,7 @@ Partial Public Class frmPRINT
         Else
             Me.ctm자동항목조정.Checked = True
         End If
-        Me.qkb()
+        Me.ev자동항목조정()
     End Sub
     Private Sub qjg(ByVal sender As Object, ByVal e As EventArgs) Handles ctm폭동기.Click
         If Me.ctm폭동기.Checked Then

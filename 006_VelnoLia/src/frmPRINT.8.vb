@@ -18,7 +18,7 @@ Partial Public Class frmPRINT
     ''' stored 잔액원장 row as an audit entry, updates the matching 거래원장 record and then rebuilds the
     ''' grid's derived rows. Control runs in this order: guard checks on qhe and the row key, an
     ''' optional confirm, cell reads by column title through pos, per-kind recalculation of display
-    ''' cells, inventory helpers qkl and qkm when an item is present, the audit insert, the update,
+    ''' cells, inventory helpers UpdateItemAmount and UpdateActAmount when an item is present, the audit insert, the update,
     ''' daily settlement and MISUCHECK, and finally balance, total-row and lock refresh. State is
     ''' shared with the rest of the form through fpS, qhe, qig and qhd, and the active cell must be
     ''' on the edited row when this is called.
@@ -180,14 +180,14 @@ Partial Public Class frmPRINT
                 upcmd.CommandText = "SELECT e.재고번호 FROM 품목테이블 C Left JOin 입고테이블 D ON D.품목 = C.코드 Left Join 유통이력 e ON e.입고code = d.code WHERE D.일자 Like ? AND D.구분 = " + CStr(구분) + " AND D.벤더 = " + CStr(buncd) + " AND D.품목 = " + CStr(거래처번호)
                 upcmd.Parameters.Clear() : upcmd.Parameters.AddWithValue("@일자", util.YEAR4(potnbr) + "%")
                 rev = VelnoLia.util.NullToStr(upcmd.ExecuteScalar())
-                ' qkl runs twice when a 재고번호 is found: "ITIS" carries 잔액 and "ITOS" carries qty.
-                If rev <> "" Then qkl(fcn, "ITIS", rev, 거래처번호, 구분, itemcode, 잔액) : qkl(fcn, "ITOS", rev, 거래처번호, 구분, itemcode, qty)
+                ' UpdateItemAmount runs twice when a 재고번호 is found: "ITIS" carries 잔액 and "ITOS" carries qty.
+                If rev <> "" Then UpdateItemAmount(fcn, "ITIS", rev, 거래처번호, 구분, itemcode, 잔액) : UpdateItemAmount(fcn, "ITOS", rev, 거래처번호, 구분, itemcode, qty)
             End If
-            ' qkm gets the same ITIS/ITOS pair unless the item's 호칭 value is 99 or 구분 is 13, 14 or
+            ' UpdateActAmount gets the same ITIS/ITOS pair unless the item's 호칭 value is 99 or 구분 is 13, 14 or
             ' 21.
             If readabc <> 99 Then
                 If VelnoLia.util.ASCAN(New Integer() {13, 14, 21}, 구분) = -1 Then
-                    qkm(fcn, "ITIS", 구분, itemcode, 잔액) : qkm(fcn, "ITOS", 구분, itemcode, qty)
+                    UpdateActAmount(fcn, "ITIS", 구분, itemcode, 잔액) : UpdateActAmount(fcn, "ITOS", 구분, itemcode, qty)
                 End If
             End If
         End If

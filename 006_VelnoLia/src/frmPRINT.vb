@@ -201,37 +201,45 @@ Partial Public Class frmPRINT
     Dim p컬럼증가 As Boolean
     Dim m행 As Integer  '출력행수
     Dim s엑셀파일 As String
-    Dim c문자값1 As String
-    Dim c문자값2 As String
+    Dim str환경폭 As String
+    Dim str환경줄 As String
     Dim d목록문서 As ListDoc
-    Dim a정수배열1() As Integer
-    Dim a정수배열2() As Integer
-    Dim a정수배열3() As Integer
-    Dim a정수배열4() As Integer
-    Dim is상태1 As Boolean
+    Dim a컬럼폭() As Integer
+    Dim a컬럼폭원본() As Integer
+    Dim a줄높이() As Integer
+    Dim a줄높이원본() As Integer
+    Dim is거래처원장 As Boolean
     ''' <summary>
     ''' FarPoint PrintInfo holds page and print settings, and this field stays Nothing until some
     ''' code assigns it.
     ''' </summary>
-    Dim p인쇄정보 As FarPoint.Win.Spread.PrintInfo
-    Dim c문자값3 As String
-    Dim c문자값4 As String
-    Dim a목록1 As ArrayList
-    Dim c문자값5 As String
-    Dim c문자값6 As String
-    Dim c문자값7 As String
-    Dim c문자값8 As String
-    Dim c문자값9 As String
-    Dim c문자값10 As String
-    Dim a목록배열() As ArrayList
+    Dim pi인쇄정보 As New FarPoint.Win.Spread.PrintInfo
+    Dim str환경폰트 As String
+    Dim str도장 As String
+    Dim arr도장위치 As New ArrayList  'qin hands this list unchanged to ListDoc as al도장
+    Dim key환경폭 As String
+    Dim key환경줄 As String
+    Dim key환경폰트 As String
+    Dim key도장 As String
+    Dim strSP As String
+    Dim str출력제목 As String
+    Dim arr합계행() As ArrayList
     Dim is상태2 As Boolean
     Dim is상태3 As Boolean
     Dim f폰트 As Font
-    Dim n정수값1 As Integer
-    Dim n정수값2 As Integer
-    Dim n정수값3 As Integer
-    Dim c문자값11 As String
+    Dim n잠금컬럼수 As Integer
+    Dim n다운시작줄1 As Integer
+    Dim n다운시작컬럼1 As Integer
+    Dim n다운시작컬럼2 As Integer
     Dim is상태4 As Boolean
+
+    ''' <summary>
+    ''' Runs the designer setup and makes the hidden-column list that callers add to before Show.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        ColVisualFalse = New ArrayList
+    End Sub
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -47,7 +47,7 @@ Partial Public Class frmSPACE
 
 #Region " 폼로드 시점 "
 
-    Private Sub frmSPACE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmSPACE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Lets the form see key presses before the focused control does.
         Me.KeyPreview = True
 

@@ -254,7 +254,7 @@ Partial Public Class frmSPACE
     ''' Closes the form on Escape and marks the key handled so it is not passed on. Other keys are
     ''' left alone.
     ''' </summary>
-    Private Sub qsy(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs)
+    Private Sub qsy(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             Case Keys.Escape
                 b.Handled = True

@@ -80,28 +80,28 @@ Partial Public Class frm최근거래가격표
     ''' <summary>
     ''' These private fields start at 0, False or Nothing until assigned.
     ''' </summary>
-    Private mDecimal1 As Decimal
+    Private ret_vat As Decimal
     Private mDecimal2 As Decimal
     Private mDecimal3 As Decimal
     Private mDecimal4 As Decimal
-    Private mFlag1 As Boolean
-    Private mFlag2 As Boolean
+    Private 단가조회완료 As Boolean
+    Private rtt As Boolean
     Private mDecimal5 As Decimal
-    Private mInt1 As Integer
-    Private mInt2 As Integer
-    Private mInt3 As Integer
+    Private kind전표 As Integer
+    Private 현재일 As Integer
+    Private 호출구분 As Integer
     Private mStr1 As String
     Private mStr2 As String
     Private mStr3 As String
     Private mStr4 As String
     Private mFlag3 As Boolean
     ''' <summary>
-    ''' fpUtil1 and fpUtil2 are Nothing until an instance of fp유틸 is assigned.
+    ''' 컬럼정보 and fpUtil2 are Nothing until an instance of fp유틸 is assigned.
     ''' </summary>
-    Private fpUtil1 As fp유틸
+    Private 컬럼정보 As fp유틸
     Private fpUtil2 As fp유틸
-    Private mInt4 As Integer
-    Private mInt5 As Integer
+    Private 시작년도 As Integer
+    Private 조회년도 As Integer
     Private mInt6 As Integer
     Private mInt7 As Integer
     Private mDecimal6 As Decimal

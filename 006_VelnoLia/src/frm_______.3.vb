@@ -301,7 +301,7 @@ Partial Public Class frm최근거래가격표
 
     End Sub
 
-    Private Sub frm최근거래가격표_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frm최근거래가격표_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim i As Integer, min As Integer
         min = ToMiliSECOND(Now) - rul
 

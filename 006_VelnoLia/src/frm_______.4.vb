@@ -23,7 +23,7 @@ Partial Public Class frm최근거래가격표
     ''' </summary>
     Private ruc As String
     ''' <summary>
-    ''' Set to true only after Load has finished, just before rvc is called.
+    ''' Set to true only after Load has finished, just before frm최근거래가격표_Activated is called.
     ''' </summary>
     Private rud As Boolean
     Private rue As fp유틸
@@ -36,7 +36,7 @@ Partial Public Class frm최근거래가격표
 
 #End Region
 
-    Private Sub frm최근거래가격표_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frm최근거래가격표_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cb매입내역조건.DataSource = New String() {"1.선택안함", "2.만등록uIF적용-만코드연동UF", "3.포스등록uIF적용-포스전표+구입처", "4.포스등록uIF적용-포스전표", "5.거래처구성만-최근순"}
         cb비고활용.DataSource = New String() {"거래처매입시 비고값", "거래처출하시 비고값", "거래처외상시 비고값"}
         F폼조정()
@@ -193,8 +193,8 @@ Partial Public Class frm최근거래가격표
         End If
         '///////////////////////////////////////////////////////////////////////
         rud = True
-        ' Once the purchase part has finished, Load hands its own sender and arguments on to rvc.
-        rvc(sender, e)
+        ' Once the purchase part has finished, Load hands its own sender and arguments on to frm최근거래가격표_Activated.
+        frm최근거래가격표_Activated(sender, e)
     End Sub
     ''' <summary>
     ''' Decodes the layout string. Characters 1–4, 5–8, 9–13 and 14–18 feed F폼조정_독립, and from
@@ -271,7 +271,7 @@ Partial Public Class frm최근거래가격표
     ''' and later pos lookups resolve these names.
     ''' </summary>
     Public Sub FP정의()
-        rue = New fp유틸(Fp)
+        rue = New fp유틸(Fp) : 컬럼정보 = rue
         rue.spFIELD = New String(,) { _
                {"거래처코드", "", ""}, _
                {"제조연월", "", ""}, _

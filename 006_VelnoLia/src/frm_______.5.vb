@@ -121,7 +121,7 @@ Partial Public Class frm최근거래가격표
                 fpRow += 1
             Next
         End If
-        If Not Me.ruq(conn) Then conn.Close() : Exit Sub
+        If Not Me.최근단가조회(conn) Then conn.Close() : Exit Sub
         ' rug 13 always calls rur, even when the menu flag is off.
         If (Me.is메뉴창띄우기 And rug <> 8 And rug <> 23 And rug <> 24) Or rug = 13 Then Me.rur(conn)
         ' Runs with the menu flag on, or for rug 8 or 23 even with it off.

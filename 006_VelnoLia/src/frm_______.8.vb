@@ -11,6 +11,7 @@ Partial Public Class frm최근거래가격표
     Public Function F복수품목용_일반_사원최종거래단가(ByVal conn As OleDbConnection, ByVal selITEM() As Integer, ByVal InWorkKind As Integer, ByVal mdate As String, ByVal cust As Integer, ByVal daeche As Integer) As DataTable
         Dim sSQL1, sSQL2 As String
         Dim i As Integer
+        Const dn As String = ","
         sSQL1 = ""
         sSQL2 = ""
         ' Each item code is followed by dn, and the list is later cut one character short of its

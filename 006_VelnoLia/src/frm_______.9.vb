@@ -121,7 +121,7 @@ Partial Public Class frm최근거래가격표
     ''' Escape as well as Enter accepts the current row rather than cancelling, and e.Handled keeps
     ''' the key from reaching the grid.
     ''' </summary>
-    Private Sub Fp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Fp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Fp.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape, Keys.Enter
                 e.Handled = True
@@ -144,7 +144,7 @@ Partial Public Class frm최근거래가격표
     ''' <summary>
     ''' On the purchase grid, both keys also select through the same path as the button.
     ''' </summary>
-    Private Sub Fp매입_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Fp매입_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Fp매입.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True
@@ -254,7 +254,7 @@ Partial Public Class frm최근거래가격표
 
     End Sub
 
-    Private Sub frm최근거래가격표_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frm최근거래가격표_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' rul is refreshed with the current time in milliseconds each time this handler runs.
         rul = ToMiliSECOND(Now)
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class frm최근거래가격표
         End If
     End Sub
 
-    Private Sub frm최근거래가격표_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frm최근거래가격표_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Form resizes reuse the panel rule, so both grids follow the window.
         Panel1_Resize(sender, e)
     End Sub

@@ -2,6 +2,9 @@ Imports System.Data.OleDb
 Imports System.IO
 
 Public Class frm복수공급자등록선택
+    Public Sub New()
+        InitializeComponent()
+    End Sub
     Dim bs내용변경 As Boolean = False
     ''' <summary>
     ''' Config key under which the grid's column widths are kept; Load builds it and FormClosing

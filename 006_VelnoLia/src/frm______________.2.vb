@@ -53,7 +53,7 @@ Partial Public Class frm거래표_메일_문자_일반용지
 	Private Sub FrmClosing(ByVal Sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
 	End Sub
 	
-    Private Sub Frm_Load(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Load(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The caller must set p상호 before the form loads, or the button shows no name.
         Me.tb상호.Text = p상호
     End Sub

@@ -466,7 +466,7 @@ Public Class frm거래표_4등분농수산
 
     End Sub
 
-    Private Sub frm영수증_Print_KeyDown(ByVal a As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm영수증_Print_KeyDown(ByVal a As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = CShort(e.KeyCode)
 
         Select Case KeyCode

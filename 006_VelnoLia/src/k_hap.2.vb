@@ -3,11 +3,11 @@ Partial Public Class k_hap
 
 #Region " 화면 초기화 "
     ''' <summary>
-    ''' Calls acsh before assigning WORK, so anything acsh runs still sees WORK as Nothing.
+    ''' Calls InitializeComponent before assigning WORK, so the designer code still sees WORK as Nothing.
     ''' </summary>
     Public Sub New(ByVal WORK As String)
         MyBase.New()
-        acsh()
+        InitializeComponent()
         Me.WORK = WORK
     End Sub
 

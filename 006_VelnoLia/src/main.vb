@@ -12,7 +12,7 @@ Partial Public Class Desk용지택배승인
     Dim LC, LD, LE, LF, LG, LH As String
     Dim fpU As fp유틸
 
-    Private Sub S_Delivery(ByVal [iS] As String)
+    Private Sub search(ByVal [iS] As String)
 
         Dim SQL$ = "", BaeD$
         Dim strBeforeDate As String

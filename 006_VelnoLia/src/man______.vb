@@ -27,7 +27,7 @@ Partial Public Class Desk전자충전관리
     ''' business number present, deposit date present, dNo non-zero, and no existing invoice. The
     ''' first check that fails decides the message.
     ''' </summary>
-    Private Function 전자계산서작성() As Boolean
+    Private Function 계산서작성() As Boolean
         If Me.fpS.RowCount = 0 Then Return False
         Dim i As Object
         Dim strSQL As String

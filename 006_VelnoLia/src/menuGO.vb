@@ -163,7 +163,7 @@ Module menuGO
         Dim nIdx As Integer
         nIdx = StrASCAN(PANMENU, cMenu) + 1
         If nIdx > 0 Then
-            If Not config.ChkPass(TAG, nIdx) Then
+            If Not config.ChkPass(Initial.MAIN판매, nIdx) Then
                 MsgBox("권한이 없습니다. 개인 권한설정(기타작업) 혹은 본사 관리자 설정메뉴에 문의 하십시오.")
                 Exit Sub
             Else
@@ -188,7 +188,7 @@ Module menuGO
         '         1               2          3
         nIdx = StrASCAN(MEMMENU, cMenu) + 1
         If nIdx > 0 Then
-            If Not config.ChkPass(TAG, nIdx) Then
+            If Not config.ChkPass(Initial.MAIN고객, nIdx) Then
                 MsgBox("권한이 없습니다. 개인 권한설정(기타작업) 혹은 본사 관리자 설정메뉴에 문의 하십시오.")
                 Exit Sub
             Else
@@ -216,7 +216,7 @@ Module menuGO
         '         1               2         3
         nIdx = StrASCAN(JAJEMENU, cMenu) + 1
         If nIdx > 0 Then
-            If Not config.ChkPass(TAG, nIdx) Then
+            If Not config.ChkPass(Initial.MAIN재고, nIdx) Then
                 MsgBox("권한이 없습니다. 개인 권한설정(기타작업) 혹은 본사 관리자 설정메뉴에 문의 하십시오.") : Exit Sub
             Else
                 If config.MAINWORK = "W" Then
@@ -239,7 +239,7 @@ Module menuGO
         '               1         2
         nIdx = StrASCAN(WONMENU, cMenu) + 1
         If nIdx > 0 Then
-            If Not config.ChkPass(TAG, nIdx) Then
+            If Not config.ChkPass(Initial.MAIN원장, nIdx) Then
                 MsgBox("권한이 없습니다. 개인 권한설정(기타작업) 혹은 본사 관리자 설정메뉴에 문의 하십시오.") : Exit Sub
             Else
                 If config.MAINWORK = "W" Then
@@ -266,7 +266,7 @@ Module menuGO
         ' Sub4할인판매 삭제메뉴
         nIdx = StrASCAN(EMMENU, cMenu)
         If nIdx > -1 Then
-            If Not config.ChkPass(TAG, nIdx + 1) Then
+            If Not config.ChkPass(Initial.MAIN어음, nIdx + 1) Then
                 MsgBox("권한이 없습니다. 개인 권한설정(기타작업) 혹은 본사 관리자 설정메뉴에 문의 하십시오.") : Exit Sub
             Else
                 Select Case nIdx + 1
@@ -284,7 +284,7 @@ Module menuGO
         ' Sub5유틸기타
         nIdx = StrASCAN(UTILMENU, cMenu)
         If nIdx > -1 Then
-            If Not config.ChkPass(TAG, nIdx + 1) Then
+            If Not config.ChkPass(Initial.MAIN기타, nIdx + 1) Then
                 MsgBox("권한이 없습니다. 개인 권한설정(기타작업) 혹은 본사 관리자 설정메뉴에 문의 하십시오.") : Exit Sub
             Else
                 Select Case nIdx + 1
@@ -367,16 +367,16 @@ Module menuGO
                     Exit Sub
                 End If
                 If nIdx + 1 <= 20 Then
-                    If Not config.ChkPass(TAG, nIdx + 1) Then
+                    If Not config.ChkPass(Initial.M판매월계표, nIdx + 1) Then
                         MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.", , cMenu) : Exit Sub
                     End If
                 Else
                     If nIdx + 1 = 21 Then
-                        If Not config.ChkPass(TAG, 16) Then
+                        If Not config.ChkPass(Initial.M판매월계표, 16) Then
                             MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.", , cMenu) : Exit Sub
                         End If
                     ElseIf nIdx + 1 = 22 OrElse nIdx + 1 = 23 Then
-                        If Not config.ChkPass(TAG, 3) Then
+                        If Not config.ChkPass(Initial.M판매월계표, 3) Then
                             MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.", , cMenu) : Exit Sub
                         End If
                     End If
@@ -390,7 +390,7 @@ Module menuGO
         ' 전표입력
         i = StrASCAN(SUB전표입력, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M판매순위표, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.", , cMenu) : Exit Sub
             Else
                 is데모용량범위내()
@@ -420,7 +420,7 @@ Module menuGO
         ' 세금계산서
         i = StrASCAN(SUB세금계산서, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M판매통신기록, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -435,7 +435,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''''''''
         i = StrASCAN(SUB판매현황, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M판매온라인발주, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -456,7 +456,7 @@ Module menuGO
         ' 순위표
         i = StrASCAN(SUB순위표, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M판매상품, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -470,7 +470,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''''''''
         i = StrASCAN(SUB일보월보, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M판매제품, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -490,7 +490,7 @@ Module menuGO
         ' 회계장부
         nIdx = StrASCAN(SUB회계장부, cMenu) + 1
         If nIdx > 0 Then
-            If Not config.ChkPass(TAG, nIdx) Then
+            If Not config.ChkPass(Initial.M고객거래처관리, nIdx) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 If config.MAINWORK = "W" Then
@@ -521,7 +521,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''''''''
         i = StrASCAN(SUB영업실적, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M고객확장DB, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -537,7 +537,7 @@ Module menuGO
         ' 영업원장 subText
         i = StrASCAN(SUB영업원장, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M고객영업실적, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -552,7 +552,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''
         i = StrASCAN(SUB라벨, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M고객일보월보, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -566,7 +566,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''
         i = StrASCAN(SUB재고보고서, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M고객명함관리, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 is데모용량범위내()
@@ -583,7 +583,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''
         i = StrASCAN(SUB재고조사서, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M재고조사서, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 is데모용량범위내()
@@ -599,7 +599,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''''''''
         i = StrASCAN(SUB소요량, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M재고재고조정, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 is데모용량범위내()
@@ -610,7 +610,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''
         i = StrASCAN(SUB지점, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M재고정리품관리, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 F폼실행("지점", cMenu, i + 1)
@@ -620,7 +620,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''
         i = StrASCAN(SUB복수거래원장, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M재고입고확인, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 Select Case i + 1
@@ -636,7 +636,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''
         nIdx = StrASCAN(SUB부가세원장, cMenu) + 1
         If nIdx > 0 Then
-            If Not config.ChkPass(TAG, nIdx) Then
+            If Not config.ChkPass(Initial.M재고출고확인, nIdx) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 If config.MAINWORK = "W" Then
@@ -657,7 +657,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''
         i = StrASCAN(SUB발주관리, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M재고유통기한, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 is데모용량범위내()
@@ -671,7 +671,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''
         i = StrASCAN(SUB수주관리, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M재고운송장, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 is데모용량범위내()
@@ -685,7 +685,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''''''
         i = StrASCAN(aCfgMenu, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M판매거래처관리, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 If i + 1 <> 3 Then is데모용량범위내()
@@ -698,7 +698,7 @@ Module menuGO
         ''''''''''''''''''''''''''''''
         i = StrASCAN(aFileMenu, cMenu)
         If i > -1 Then
-            If Not config.ChkPass(TAG, i + 1) Then
+            If Not config.ChkPass(Initial.M판매거래표입력, i + 1) Then
                 MsgBox("권한이 없습니다. pos 사용자 관리에 문의 하십시오.") : Exit Sub
             Else
                 is데모용량범위내()
@@ -822,7 +822,7 @@ Module menuGO
                     m.Tag = cMenu
                     m.ShowDialog()
                 Case "어디서나알림"
-                    If Not config.ChkPass(TAG, 10) Then
+                    If Not config.ChkPass(Initial.M재고운송조회, 10) Then
                         MsgBox("사용할 권한이 없습니다.")
                         Exit Sub
                     End If
@@ -830,7 +830,7 @@ Module menuGO
                     m.Tag = cMenu
                     m.ShowDialog()
                 Case "예약거래서비스"
-                    If ChkPass(TAG, 5) AndAlso (MainUt.F특수업종(6) Or MainUt.F특수업종(13)) Then
+                    If ChkPass(Initial.M재고운송조회, 5) AndAlso (MainUt.F특수업종(6) Or MainUt.F특수업종(13)) Then
                     Else
                         MsgBox("입고/출고 검수를 사용할 권한이 없습니다. POS사용제한을 풀어주시고 설정하시기 바랍니다.")
                         Exit Sub
@@ -850,7 +850,7 @@ Module menuGO
                         End If
                         F독립폼관리(New frm복수공급자등록선택)
                     Case 2 ' "단가처리법"
-                        If Not config.ChkPass(TAG, 38) Then MsgBox("권한이 없습니다.") : Exit Sub
+                        If Not config.ChkPass(Initial.M재고운송조회, 38) Then MsgBox("권한이 없습니다.") : Exit Sub
                         F독립폼관리(New frm단가처리법())
                     Case 13 ' "DrTAX부가세신고(홈택스전용파일)"
                         F폼실행("DrTAX부가세신고", cMenu)
@@ -933,7 +933,7 @@ Module menuGO
                     Case 44
                         클라우드이미지관리()
                     Case Else
-                        If Not config.ChkPass(TAG, 5) Then
+                        If Not config.ChkPass(Initial.M재고운송조회, 5) Then
                             MsgBox("권한이 없습니다. POS사용제한을 풀어주시고 설정하시기 바랍니다.")
                             Exit Sub
                         End If

@@ -1,4 +1,5 @@
 Imports Microsoft.VisualBasic.Compatibility.VB6
+Imports VelnoLia.card.KiccVCAT.VCATGlobals
 
 Partial Public Class C카드단말기
 
@@ -7,7 +8,7 @@ Partial Public Class C카드단말기
     ''' pCardResult. It then picks the work code from CARD_KIND and CARD_WORK and joins every field,
     ''' each through ASPACE at a fixed width, into one message that is logged and returned.
     ''' </summary>
-    Private Function Make승인전문() As String
+    Private Function dch() As String
         Dim 거래순번 As FixedLengthString = New FixedLengthString(32)
         KiccDLL.epGetCatSeqNo(거래순번.Value)
         Dim szI As String = 거래순번.Value
@@ -229,7 +230,7 @@ Partial Public Class C카드단말기
     ''' Sends one input named SignData under TranCode 9127; the return code is dropped, and failures
     ''' surface only through Execute거래's message box.
     ''' </summary>
-    Private Sub SendSignData(sSignData As String)
+    Private Sub dci(sSignData As String)
         Dim names As String() = New String(0) {"SignData"}
         Dim InVars As String() = New String(0) {sSignData}
         Dim TranCode As String = "9127"
@@ -299,42 +300,42 @@ Partial Public Class C카드단말기
 
     End Function
 
-    Private Function GetSTX() As String
+    Private Function dck() As String
         Return 제어_변환(eSTX)
     End Function
 
     ''' <summary>
     ''' These return literal code text, which is never passed through 제어_변환.
     ''' </summary>
-    Private Function CtrlCode29() As String
+    Private Function dcl() As String
         Return "29"
     End Function
 
-    Private Function CtrlCode30() As String
+    Private Function dcm() As String
         Return "30"
     End Function
 
-    Private Function CtrlCode31() As String
+    Private Function dcn() As String
         Return "31"
     End Function
 
-    Private Function CtrlCode32() As String
+    Private Function dco() As String
         Return "32"
     End Function
 
-    Private Function CtrlCode33() As String
+    Private Function dcp() As String
         Return "33"
     End Function
 
-    Private Function CtrlCode34() As String
+    Private Function dcq() As String
         Return "34"
     End Function
 
-    Private Function CtrlCode35() As String
+    Private Function dcr() As String
         Return "35"
     End Function
 
-    Private Function CtrlCode36() As String
+    Private Function dcs() As String
         Return "36"
     End Function
 
@@ -342,7 +343,7 @@ Partial Public Class C카드단말기
     ''' Pads to 20 characters before hex conversion, so "AB" gives "37" + "4142" followed by
     ''' eighteen "20"s; longer text is not cut.
     ''' </summary>
-    Private Function MakeTextField(sText As String) As String
+    Private Function dct(sText As String) As String
         sText = 제어_변환(sText.PadRight(20, " "c))
         Return "37" + sText
     End Function
@@ -352,7 +353,7 @@ Partial Public Class C카드단말기
     ''' "82". Next comes the data length as four zero-padded decimal digits, then the data, both in
     ''' hex. For &amp;H27 with "AB" the result is "81" + "30303032" + "4142".
     ''' </summary>
-    Private Function Make제어필드(nCode As Integer, sData As String) As String
+    Private Function dcu(nCode As Integer, sData As String) As String
         Dim strCtrl As String = ""
 
         If nCode = &H5D Then

@@ -345,7 +345,7 @@ Partial Module util
         Return True
     End Function
 
-    Public Function CTOD(ByVal mDATE As String) As Date
+    <System.Runtime.CompilerServices.Extension()> Public Function CTOD(ByVal mDATE As String) As Date
         mDATE = mDATE.Trim
 
         ' Blank input, or any length other than 8 or 10, returns x가상시계. Callers cannot tell that

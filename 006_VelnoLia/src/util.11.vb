@@ -45,7 +45,7 @@ Partial Module util
         End If
     End Function
 
-    Public Function MONTHCH2(ByVal MMON As String, ByVal GIHO As String) As String
+    Public Function MONTHCH2(ByVal MMON As String, Optional ByVal GIHO As String = "") As String
         Dim XDATE As Date
 
         ' Only the first five characters of MMON are used, and "-01" is appended so that CTOD
@@ -61,7 +61,7 @@ Partial Module util
         ADDDATE = pDATE.AddDays(VALUE)
     End Function
 
-    Public Function StrIF(ByVal condI As Boolean, ByVal StrTRUE As String, ByVal StrFALSE As String) As String
+    Public Function StrIF(ByVal condI As Boolean, Optional ByVal StrTRUE As String = "1", Optional ByVal StrFALSE As String = "0") As String
         If condI Then
             StrIF = StrTRUE
         Else
@@ -641,7 +641,7 @@ Partial Module util
             lastServer = CType(r.Next(0, srvs.Length), UInt32)
         End Sub
 
-        Private Function NextServer() As System.Net.IPAddress
+        Private Function GetNtpServerAddress() As System.Net.IPAddress
             ' The index wraps around with Mod, so it always stays within srvs. The server at the
             ' random starting index itself is reached only after all the others.
             Me.lastServer = CUInt((lastServer + 1) Mod srvs.Length)

@@ -45,7 +45,7 @@ Partial Module util
 
     '1. 전체 크기가 지정된 크기보다 작을 경우 앞과 뒤에 "공백(SPACE)"을 삽입
     '2. pWork값이 "A"이면, 뒤에 공백 pWork값이 "B"이면, 앞,뒤에 공백
-    Public Function prtASPACE(ByVal pTEM As String, ByVal pNUM As Integer, Optional ByVal pWork As String = "A") As String
+    <System.Runtime.CompilerServices.Extension()> Public Function prtASPACE(ByVal pTEM As String, ByVal pNUM As Integer, Optional ByVal pWork As String = "A") As String
         ' Width here comes from Asc: a character whose Asc code is negative counts as two columns,
         ' and any other counts as one.
         Dim CNT, TMP, REC As Integer
@@ -90,7 +90,7 @@ Partial Module util
     End Function
 
     '1. 문자와 숫자가 혼용된 자료에 최 우측에 숫자위치 결정(문자로 표현)
-    Public Function prtRSPACE(ByVal pTEM As String, ByVal pNUM As Integer) As String
+    <System.Runtime.CompilerServices.Extension()> Public Function prtRSPACE(ByVal pTEM As String, ByVal pNUM As Integer) As String
         Dim CNT, TMP As Integer, REC As String = ""
 
         CNT = 0 : TMP = 0 : prtRSPACE = ""
@@ -346,7 +346,7 @@ Partial Module util
     End Function
 
     '글자수만큼 잘라냄
-    Public Function SUBS(ByVal cTEXT As String, ByVal nPOSI As Integer, Optional ByVal nEA As Integer = 10000000) As String
+    <System.Runtime.CompilerServices.Extension()> Public Function SUBS(ByVal cTEXT As String, ByVal nPOSI As Integer, Optional ByVal nEA As Integer = 10000000) As String
         ' Positions are 1-based and out-of-range requests are clamped instead of throwing. A start
         ' below 1 becomes 1, a start past the end returns "", and a count reaching past the end is
         ' cut, so SUBS("abcdef", 5, 10) gives "ef".
@@ -358,7 +358,7 @@ Partial Module util
         Return cTEXT.Substring(nPOSI - 1, nEA)
     End Function
 
-    Public Function STRT(ByVal cTEXT As String, ByVal cSEAR As String, Optional ByVal cREPLACE As String = "") As String
+    Public Function STRT(ByVal cTEXT As String, Optional ByVal cSEAR As String = " ", Optional ByVal cREPLACE As String = "") As String
         ' String.Replace rejects an empty search string, so that case and a Nothing text both
         ' return the input unchanged.
         If cSEAR.Length = 0 OrElse cTEXT Is Nothing Then Return cTEXT
@@ -393,7 +393,7 @@ Partial Module util
         Return Left(SPACE(Int((nEA - LENS) / 2)) & cTEXT & SPACE(nEA), nEA)
     End Function
 
-    Public Function drLEFT(ByVal cTEXT As String, ByVal nEA As Integer) As String
+    <System.Runtime.CompilerServices.Extension()> Public Function drLEFT(ByVal cTEXT As String, ByVal nEA As Integer) As String
         Return SUBS(cTEXT, 1, nEA)
     End Function
 

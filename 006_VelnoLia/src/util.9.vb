@@ -13,7 +13,7 @@ Partial Module util
     '           STAR : N->no 기호 S->star기호
     'RETURNS : string value.
     '---------------------------------------------------------------------------
-    Function TRA(ByVal NUM As Decimal, ByVal PIC As String, Optional ByVal STAR As String = "N", Optional ByVal TRA_SPACE강제 As Integer = -1, Optional ByVal TRA_ZERO강제 As Integer = -1) As String
+    Function TRA(ByVal NUM As Decimal, Optional ByVal PIC As String = "", Optional ByVal STAR As String = "N", Optional ByVal TRA_SPACE강제 As Integer = -1, Optional ByVal TRA_ZERO강제 As Integer = -1) As String
 
         'PIC에서 소수점 이하 자리수 계산하기
         Dim sTRA As String
@@ -292,7 +292,12 @@ Partial Module util
     ''' Formats with TRA, first passing the picture through the same rewrite as GUMPIC whenever the
     ''' global svGUMSOSU is nonzero. The space and zero options are left to the global settings.
     ''' </summary>
-    Function TRG(ByVal NUM As Decimal, ByVal PIC As String, Optional ByVal STAR As String = "N") As String
+    ''' <summary>TRG with the money picture xxPICGUM.</summary>
+    Function TRG(ByVal NUM As Decimal) As String
+        Return TRG(NUM, xxPICGUM)
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> Function TRG(ByVal NUM As Decimal, ByVal PIC As String, Optional ByVal STAR As String = "N") As String
         Dim strPIC As String
 
         If svGUMSOSU = 0 Then '출고단가 0인 경우
@@ -445,7 +450,7 @@ Partial Module util
     '---------------------------------------------------------------------------
     'NAME : arrObjADD
     '---------------------------------------------------------------------------
-    Sub arrObjADD(ByRef mArray(,) As Object, ByVal Args() As Object)
+    Sub arrObjADD(ByRef mArray(,) As Object, ByVal ParamArray Args() As Object)
 
         '----------------------------------------------------------------
         'Arrays are 0 based, but recorded the number for
@@ -602,7 +607,7 @@ Partial Module util
     ''' Returns the index of the first row whose column n컬럼 equals cSEAR, or -1. With Option Strict
     ''' Off, the comparison is late bound on the cell's runtime type.
     ''' </summary>
-    Function altASCAN(ByVal al As ArrayList, ByVal cSEAR As String, ByVal n컬럼 As Integer) As Integer
+    Function altASCAN(ByVal al As ArrayList, ByVal cSEAR As String, Optional ByVal n컬럼 As Integer = 0) As Integer
         For i As Integer = 0 To al.Count - 1
             If al.Item(i)(n컬럼) = cSEAR Then
                 Return i

@@ -205,7 +205,7 @@ Partial Module util
     ''' Reads the 메뉴색상사용 setting once. When it is 1, every button takes p바탕색; any other value makes
     ''' every button Transparent. An empty array has an upper bound of -1, so the loop does not run.
     ''' </summary>
-    Public Sub F버튼색상처리(ByVal p바탕색 As Color, ByVal p버튼() As Button)
+    Public Sub F버튼색상처리(ByVal p바탕색 As Color, ByVal ParamArray p버튼() As Button)
         Dim 버튼색상 As Integer = cfg숫자("메뉴색상사용", "", "")
         Dim n As Integer
         For n = 0 To p버튼.GetUpperBound(0)

@@ -66,7 +66,7 @@ Partial Public Class TIOSHEET
 
         If nowRow > -1 Then
 
-            Call Oil_ROW이동(nowRow, 0)
+            Call aokl(nowRow, 0)
             Me.fp.EditMode = False
             Me.bt전표내품명검색반복.Focus()
 
@@ -156,7 +156,7 @@ Partial Public Class TIOSHEET
 
     Private Sub bt되돌리기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt되돌리기.Click
 
-        Call 행의INSERT_FROM_ARRAY(Me.aoff, "", True)
+        Call F복사쓰기(Me.aoff, "", True)
         Me.aoff = New ArrayList
         Me.bt되돌리기.Visible = False
 
@@ -328,7 +328,7 @@ Partial Public Class TIOSHEET
             Call GET마스터번호생성()
 
             aode = True
-            Call F전표유형별표시()
+            Call F헤더버튼설정()
 
             mCust = CInt(CInt(mJi = mSa) = 0)
 

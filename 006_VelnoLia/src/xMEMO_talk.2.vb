@@ -68,7 +68,7 @@ Partial Public Class xMEMO_talk
     ''' <summary>
     ''' Activation marks the memo as being read, unless it comes right after a Deactivate.
     ''' </summary>
-    Private Sub xMEMO_talk_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub xMEMO_talk_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         내가읽는중 = True
 
@@ -87,7 +87,7 @@ Partial Public Class xMEMO_talk
     ''' <summary>
     ''' Clears the reading flag and stamps the time that the next Activated compares against.
     ''' </summary>
-    Private Sub xMEMO_talk_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub xMEMO_talk_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
 
         내가읽는중 = False
         상태주기 = ToMiliSECOND(Now)
@@ -95,7 +95,7 @@ Partial Public Class xMEMO_talk
         읽음기록()
 
     End Sub
-    Private Sub xMEMO_talk_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub xMEMO_talk_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
 
     End Sub
@@ -106,7 +106,7 @@ Partial Public Class xMEMO_talk
     Public Sub kill스레드()
         If 덧글갱신스레드 IsNot Nothing Then 덧글갱신스레드.Abort()
     End Sub
-    Private Sub xMEMO_talk_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub xMEMO_talk_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' When the global x종료 flag is set, the form closes right away, without unregistering from
         ' XMEMO and without the popup-mode check.
@@ -133,17 +133,18 @@ Partial Public Class xMEMO_talk
 
 
     End Sub
-    Private Sub xMEMO_talk_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub xMEMO_talk_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only the fixed-size hosting path forces Normal state and sets 폼로드됨.
         If is사이즈정상모드로열기 = True Then
             Me.WindowState = FormWindowState.Normal
             폼로드됨 = True
         End If
     End Sub
-    Private Sub xMEMO_talk_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub xMEMO_talk_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        폼생성완료 = True
 
     End Sub
-    Private Sub xMEMO_talk_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) 'keypreview = true
+    Private Sub xMEMO_talk_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown 'keypreview = true
         내가읽는중 = True
         Select Case e.KeyCode
             Case Keys.Escape : e.Handled = True : Me.Close()
@@ -155,7 +156,7 @@ Partial Public Class xMEMO_talk
     ''' starts. The first tick is called directly so that comments appear without waiting a full
     ''' interval.
     ''' </summary>
-    Private Sub xMEMO_talk_Load1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub xMEMO_talk_Load1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         Call 폼초기화()
         Me.Text = config.xID & " "
@@ -200,7 +201,7 @@ Partial Public Class xMEMO_talk
         Dim st글자색 As String = ""
 
         txt덧글.Font = F폰트변환(SUBS(서식, 2, 30), "", "")
-        Call 본문배경색설정(F컬러변환(SUBS(서식, 32, 15)))
+        Call auph(F컬러변환(SUBS(서식, 32, 15)))
         st위치 = SUBS(서식, 47, 18)
         st글자색 = SUBS(서식, 69, 15)
 

@@ -110,7 +110,7 @@ Partial Public Class xMEMO_talk
 		Next
 		'***************************************************************************************************
 		If 첫째명령 Then
-			aupa(False)
+			XMEMO_LIST로딩(False)
 			aumy = True
 		End If
 		If 둘째명령 Then
@@ -176,7 +176,7 @@ Partial Public Class xMEMO_talk
 		auoe = False
 	End Sub
 	'=============================================================================================================
-	Private Sub 통신타이머_Tick(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles tm덧글갱신.Tick
+	Private Sub tm덧글갱신_Tick(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles tm덧글갱신.Tick
 		' Refreshing is skipped entirely in power-save mode.
 		If config.x절전모드 Then Exit Sub
 		'***************************************************************************************************
@@ -281,7 +281,7 @@ Partial Public Class xMEMO_talk
 		aupu(발신인, e)
 	End Sub
 	'=============================================================================================================
-	Private Sub 배경색설정(ByVal 배경색 As Color)
+	Private Sub auph(ByVal 배경색 As Color)
 		' A stored, non-blank setting overrides the colour argument.
 		Dim 설정값 As String = cfgRead("", "", "")
 		If 설정값.Trim.Length > 0 Then

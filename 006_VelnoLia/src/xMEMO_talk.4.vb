@@ -260,7 +260,7 @@ Partial Public Class xMEMO_talk
         oThread.Start(a)
     End Sub
 
-    Private Sub aupo(a As String)
+    Private Sub aurm(a As String)
         aunm = Path.GetFileName(a)
         Dim o As FileStream
         Dim r As StreamReader
@@ -272,10 +272,10 @@ Partial Public Class xMEMO_talk
             r = New StreamReader(o)
             ReDim aung(0 To o.Length - 1)
             o.Read(aung, 0, o.Length)
-            ' aupe is called with the notice text and the file name only after the whole file is
+            ' F수정 is called with the notice text and the file name only after the whole file is
             ' in aung. Any failure while opening or reading jumps to the Catch block, which clears
             ' the input and resets the cursor.
-            aupe("빈 파일명을 입력하고 전송하세요.:" & aunm, True)
+            F수정("빈 파일명을 입력하고 전송하세요.:" & aunm, True)
             tb발신문자.Text = ""
         Catch ex As Exception
             tb발신문자.Text = ""
@@ -334,14 +334,14 @@ Partial Public Class xMEMO_talk
 
         Dim OleCom As OleDb.OleDbCommand = OleCon.CreateCommand
 
-        ' Deletes by the numeric key aunw. aupc(False) then runs so the menu state and the view
+        ' Deletes by the numeric key aunw. xM덧글_talk로드(False) then runs so the menu state and the view
         ' reflect the deletion.
         OleCom.CommandText = "delete from xmemo_talk where key값 = " & aunw
         OleCom.ExecuteNonQuery()
 
         OleCon.Close()
 
-        aupc(False)
+        xM덧글_talk로드(False)
     End Sub
 
     Private Sub aupu(a As Object, b As EventArgs) Handles bt전송.Click
@@ -358,7 +358,7 @@ Partial Public Class xMEMO_talk
                 s = vbCrLf & vbCrLf & "◇ 【긴급 발송_" & s
                 lb긴급.ForeColor = Color.Black
         End Select
-        Me.aupe(s, True)
+        Me.F수정(s, True)
     End Sub
 
     Private Sub aupv(a As Object, b As EventArgs) Handles tb발신문자.TextChanged
@@ -420,12 +420,12 @@ Partial Public Class xMEMO_talk
         c.FullOpen = True
         c.AnyColor = True
         If c.ShowDialog = DialogResult.OK Then
-            ' The new colour is saved first and the profile arrays reloaded before aupc(False)
+            ' The new colour is saved first and the profile arrays reloaded before xM덧글_talk로드(False)
             ' runs, so the refresh sees the new colour. aumx then queues the auql step for the
             ' next tick.
             XMEMO.profile내덧글색상(autokey, c.Color, Color.Black, True)
             aupy()
-            aupc(False)
+            xM덧글_talk로드(False)
             aumx = True
         End If
     End Sub
@@ -505,7 +505,7 @@ Partial Public Class xMEMO_talk
         Else
             util.cfg("덧글대화시각표시", "N")
         End If
-        aupc(False)
+        xM덧글_talk로드(False)
     End Sub
 
     ''' <summary>

@@ -12,13 +12,13 @@ Partial Public Class xMEMO_talk
     ''' bytes in aunt. Each new row starts by passing the shared cursor rowPos to auqm, and every
     ''' cell's column is found by name through auok.pos, so the column layout is defined outside
     ''' this method. Writer colours come from the parallel arrays auoa and auob, and at the end the
-    ''' grid is cut back to the rows written and aurj is called once.
+    ''' grid is cut back to the rows written and fp_SizeChanged is called once.
     ''' </summary>
     Private Sub auql()
 
 
         ' The whole build runs only when this check returns True; otherwise the grid is left
-        ' untouched and aurj is not called.
+        ' untouched and fp_SizeChanged is not called.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(20764) Then
             Dim attachFont As Font
             ' Built once from configuration and shared by every attachment row and every reply
@@ -343,7 +343,7 @@ Partial Public Class xMEMO_talk
             fpS.RowCount -= 1
             ' Called with a new sender and empty event arguments, after the row count is final, so
             ' whatever it does sees the trimmed grid.
-            aurj(New Object, New EventArgs)
+            fp_SizeChanged(New Object, New EventArgs)
         End If
     End Sub
 

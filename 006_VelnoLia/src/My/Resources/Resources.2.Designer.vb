@@ -7,7 +7,12 @@ Namespace My.Resources
     
     Partial Friend Module Resources
         
-        Private ahgw As Global.System.Globalization.CultureInfo
+        ' ahgw is the culture of Resources.Designer.vb (resourceCulture), which Culture sets.
+        Private ReadOnly Property ahgw() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+        End Property
         
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.

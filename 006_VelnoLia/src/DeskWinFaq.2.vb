@@ -1,0 +1,7 @@
+Partial Class DeskWinFaq
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+End Class

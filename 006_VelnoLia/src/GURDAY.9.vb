@@ -1,0 +1,9 @@
+Partial Public Class GURDAY
+
+    ''' <summary>
+    ''' Set by 중복제거 for the chosen report: the cfg section of the print layout, and the width and
+    ''' font defaults handed to the result form.
+    ''' </summary>
+    Dim uhg, uhj, uhk As String
+
+End Class

@@ -1,0 +1,7 @@
+Partial Class GurBeltevex
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+End Class

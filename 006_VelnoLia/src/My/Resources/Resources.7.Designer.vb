@@ -1,0 +1,96 @@
+Namespace My.Resources
+
+    '' Properties whose callers stand in the program but whose entries were not in this file; no hidden number
+    '' is known for them, so each is looked up under its own property name.
+    Partial Friend Module Resources
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property 기억() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(기억), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property 기억하지않음() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(기억하지않음), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property 무료전용프로그램() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(무료전용프로그램), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property 전표입력02_입금_GRN() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금_GRN), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property 전표입력02_입금() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property 백업2() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(백업2), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property 복구() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(복구), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property rr() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject(NameOf(rr), ahgw)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '<summary>
+        '  Looks up a localized string.
+        '</summary>
+        Friend ReadOnly Property MysqlInsert() As String
+            Get
+                Return ResourceManager.GetString(NameOf(MysqlInsert), ahgw)
+            End Get
+        End Property
+    End Module
+End Namespace

@@ -1,0 +1,7 @@
+Partial Class XCARD
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+End Class
