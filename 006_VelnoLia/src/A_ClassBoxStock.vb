@@ -46,6 +46,36 @@ Public Class C박스재고
         tb박스재고 = dt박스재고
     End Sub
     ''' <summary>
+    ''' Stores the table, the branch work mode (JIWORK) and the branch codes; the caller then runs
+    ''' new이월재고호출 and new재고전표처리. The first branch code becomes 지점조건.
+    ''' </summary>
+    Public Sub New(ByVal dt박스재고 As DataTable, ByVal pJIWORK As Integer, ByVal pJIGARR() As Integer)
+        MyBase.New()
+
+        tb박스재고 = dt박스재고
+        JIWORK = pJIWORK
+        If pJIGARR IsNot Nothing Then JIGARR = pJIGARR
+        If JIGARR.Length > 0 Then 지점조건 = CStr(JIGARR(0))
+    End Sub
+    ''' <summary>
+    ''' For an item list on a sheet: dt_pub (itemcode column) limits the items and is searched for
+    ''' their category, lstItem and f are the sheet and its column helper, p일자 the optional date
+    ''' limit. The box stock is computed at once into a table of its own.
+    ''' </summary>
+    Public Sub New(ByVal dt_pub As DataTable, ByVal lstItem As FarPoint.Win.Spread.SheetView, ByVal f As fp유틸, Optional ByVal p일자 As String = "")
+        MyBase.New()
+
+        tb품목 = dt_pub
+        dv품목 = New DataView(dt_pub)
+        dv품목.RowStateFilter = DataViewRowState.CurrentRows
+        dv품목.Sort = "itemcode"
+        sv시트 = lstItem
+        fp도구 = f
+        ddate조건 = p일자
+        tb박스재고 = New DataTable
+        박스재고산출()
+    End Sub
+    ''' <summary>
     ''' Uses one connection for two steps: load carried-over rows, then apply vouchers. The order
     ''' matters because voucher processing finds rows by the key column that new이월재고호출 adds.
     ''' </summary>

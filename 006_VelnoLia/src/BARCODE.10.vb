@@ -96,8 +96,8 @@ Partial Public Class BARCODE
                 Next
             End If
         Next
-        ' att runs once, after every checked transaction has been copied.
-        att()
+        ' qty변동 runs once, after every checked transaction has been copied.
+        qty변동()
     End Sub
 
     Private Sub cb바코드1_가격_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb바코드1_가격.SelectedIndexChanged

@@ -15,9 +15,9 @@ Partial Public Class BARCODE
     ''' document, then prints either directly or through the preview form.
     ''' </summary>
     Private Sub bt전용프린터1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전용프린터1.Click
-        ' Nothing is printed when enterprise.free_print_GG is set or when F인쇄확인 returns False.
+        ' Nothing is printed when enterprise.free_print_GG is set or when F바코드작성 returns False.
         If enterprise.free_print_GG Then Exit Sub
-        If F인쇄확인() = False Then Exit Sub
+        If F바코드작성() = False Then Exit Sub
         Dim PD1 As ListBarCode
         Dim f프린터 As String
         Dim F_PREVIEW As frmPREVIEW
@@ -123,7 +123,7 @@ Partial Public Class BARCODE
     Private Sub bt전용프린터2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전용프린터2.Click
         ' Prints layout 2 through ListBarCode2, under the same two guards as layout 1.
         If enterprise.free_print_GG Then Exit Sub
-        If F인쇄확인() = False Then Exit Sub
+        If F바코드작성() = False Then Exit Sub
 
         Fp전체여백S.ClearRange(1, 1, Fp전체여백S.RowCount, Fp전체여백S.ColumnCount, True)      '모두지움
 
@@ -367,10 +367,10 @@ Partial Public Class BARCODE
 
             End Try
             ' F폭줄디자인 applies this layout's stored design values to the 전체여백 and 바코드1 sheets, then
-            ' F바코드1미리보기 redraws the preview from the new selections.
+            ' F라벨설정 redraws the preview from the new selections.
             F폭줄디자인(Fp전체여백.Sheets(0), s전체여백기본폭줄, a전체여백폭줄(n구분))
             F폭줄디자인(Fp바코드1.Sheets(0), s바코드1기본폭줄, a바코드1폭줄(n구분))
-            F바코드1미리보기()
+            F라벨설정()
         End If
     End Sub
 
@@ -425,11 +425,11 @@ Partial Public Class BARCODE
             cb바코드2_가로갯수.SelectedIndex = nMAX행 - 1
             cb바코드2_세로갯수.SelectedIndex = nMAX열 - 1
 
-            ' Cell (0,0) becomes active and selected, and Fp바코드2옵션설정 loads its options into the
+            ' Cell (0,0) becomes active and selected, and lb바코드2_TEXT loads its options into the
             ' editing controls.
             Fp바코드2.Sheets(0).SetActiveCell(0, 0)
             Fp바코드2.Sheets(0).AddSelection(0, 0, 1, 1)
-            Fp바코드2옵션설정(0, 0)
+            lb바코드2_TEXT(0, 0)
             Fp바코드2.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
         End If
     End Sub
@@ -461,7 +461,7 @@ cb바코드1_정렬3.SelectedIndexChanged, cb바코드1_정렬4.SelectedIndexCha
         ' Each alignment change redraws the layout 1 preview, but only after initialization has
         ' finished.
         If is초기화완료 = False Then Exit Sub
-        F바코드1미리보기()
+        F라벨설정()
     End Sub
 
 

@@ -139,7 +139,7 @@ Partial Public Class BARCODE
     Private Sub tb바코드2_라벨_TEXTCHANGED(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb바코드2_라벨.TextChanged
         If Not isLoad Then Exit Sub
 
-        Call Fp바코드2_라벨(sender, e)
+        Call cb바코드2_항목_SelectedIndexChanged(sender, e)
     End Sub
 
     Private Sub bt바코드2_테스트_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt바코드2_테스트.Click
@@ -359,7 +359,7 @@ Partial Public Class BARCODE
 
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            Call Set출력탭()
+            Call asu()
 
         End If
 

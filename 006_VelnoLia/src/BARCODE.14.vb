@@ -220,7 +220,7 @@ Partial Public Class BARCODE
                 End With
             End If
         Next
-        제품지정개별화面생성SELCOMPARER()
+        qty변동()
 
     End Sub
 

@@ -6,7 +6,7 @@ Partial Public Class BARCODE
     ''' print-options string.
     ''' </summary>
     Private aqz, ara, arb, arc, ard, arf As String, arh() As Integer, ari() As Integer, ars() As String
-    Private art, aru As String, asb As Boolean, asc As Integer, asd() As String, ase() As String, asf() As String
+    Private art, aru As String, asc As Integer, asd() As String, ase() As String, asf() As String
     Private asj, ask, asl As String
     Private aso As C지점고정
 
@@ -149,10 +149,11 @@ Partial Public Class BARCODE
             End Select
         End If
 
-        ' asb is set only after every control has been filled, just before auk and aum run.
-        asb = True
-        Call auk(sender, e)
-        Call aum(sender, e)
+        ' is초기화완료 is set only after every control has been filled, just before the two layout
+        ' handlers load the chosen layouts.
+        is초기화완료 = True
+        Call cb바코드1_양식_SelectedIndexChanged(sender, e)
+        Call cb바코드2_양식_SelectedIndexChanged(sender, e)
     End Sub
 
 End Class

@@ -81,7 +81,7 @@ Partial Public Class BARCODE
         ' The print document takes the form's shared coordinates, rectangles, item texts,
         ' alignments and start index as they stand now. is테스트 marks this run as a test print.
         Dim pd As New ListBarCode
-        pd.oSpd = oSpd
+        pd.f = f
         pd.is테스트 = True
         pd.FpS = Fp전체여백S
         pd.Fp바코드 = Fp전체여백
@@ -170,7 +170,7 @@ Partial Public Class BARCODE
     End Sub
 
     ''' <summary>
-    ''' Copies the item texts and alignments into the preview sheet, then calls F라벨설정값변경. Unlike the
+    ''' Copies the item texts and alignments into the preview sheet, then calls 바코드1폰트셋. Unlike the
     ''' other handlers, it stops when 잠금처리 returns True.
     ''' </summary>
     Private Sub F라벨설정()
@@ -191,7 +191,7 @@ Partial Public Class BARCODE
         Fp바코드1S.Cells(3, 0).HorizontalAlignment = cb바코드1_정렬4.SelectedIndex + 1
         Fp바코드1S.Cells(4, 0).HorizontalAlignment = cb바코드1_정렬5.SelectedIndex + 1
 
-        Call F라벨설정값변경("", True)
+        Call 바코드1폰트셋("", True)
     End Sub
 
     ''' <summary>
@@ -239,14 +239,14 @@ Partial Public Class BARCODE
 
     ''' <summary>
     ''' Fills the print grid with one row per remembered code found in the query result. It also
-    ''' picks the price column, derives price texts and runs the barcode check at the end.
+    ''' picks the price column, derives price texts and recounts the print total at the end.
     ''' </summary>
     Private Sub atk()
         If Functions.잠금처리(496) = False Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
 
-        With oSpd
+        With fp주유틸
             '출고번호로 조회하기
             Dim 출고번호 As Integer
 
@@ -311,9 +311,9 @@ Partial Public Class BARCODE
 
 
 
-                    ' 바코드2단위항목 values 2 to 6 pick 단가B to 단가F, and any other value picks 단가A. For
+                    ' xiValue3 values 2 to 6 pick 단가B to 단가F, and any other value picks 단가A. For
                     ' example, 4 uses 단가D.
-                    Select Case 바코드2단위항목
+                    Select Case xiValue3
 
                         Case 2 : fpS.Cells(cnt, .pos("단가", True, True)).Text = TRA(dv("단가B"), config.xxPICPR, "", -1, -1)
                         Case 3 : fpS.Cells(cnt, .pos("단가", True, True)).Text = TRA(dv("단가C"), config.xxPICPR, "", -1, -1)
@@ -361,7 +361,7 @@ Partial Public Class BARCODE
             ' leave cnt at 2, giving 3 rows. With no match the count becomes 0.
             fpS.RowCount = cnt + 1
 
-            Call F바코드체크()
+            Call qty변동()
             Me.Cursor = Cursors.Arrow
         End With
     End Sub

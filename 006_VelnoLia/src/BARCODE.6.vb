@@ -70,8 +70,8 @@ Partial Public Class BARCODE
 
         Conn.Close()
 
-        ' atl and atm call att once the grid is filled. atn does not.
-        att()
+        ' atl and atm call qty변동 once the grid is filled. atn does not.
+        qty변동()
 
     End Sub
 
@@ -170,7 +170,7 @@ Partial Public Class BARCODE
 
         Conn.Close()
 
-        att()
+        qty변동()
 
     End Sub
 

@@ -149,7 +149,7 @@ Partial Public Class BARCODE
             n시작위치 = ROW * Fp시작위치S.ColumnCount + COL
         End If
 
-        Call P인쇄_바코드용지크기(13, 5)
+        Call F라벨사이즈설정(13, 5)
         ' Only data is cleared, from row 1 and column 1 onward, so row 0 and column 0 keep their
         ' contents.
         Fp전체여백S.ClearRange(1, 1, Fp전체여백S.RowCount, Fp전체여백S.ColumnCount, True)

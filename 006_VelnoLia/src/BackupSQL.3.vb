@@ -118,8 +118,8 @@ Partial Public Class BackupSQL
                 adp_NEW.Fill(dt_NEW)
             Catch EX As Exception
                 MsgBox(EX.Message & " " & "CONS_MDB 오류, 환경설정의 백업및복원경로를 통상DB가 있는 경로로 변경 바랍니다", MsgBoxStyle.OkOnly)
-                P0(True)
-                G1(EX.Message & vbCrLf & "백업디비경로오류")
+                백업폴더생성임시(True)
+                F에러리포트(EX.Message & vbCrLf & "백업디비경로오류")
 
                 ck클라우드백업.Checked = False
 
@@ -179,8 +179,14 @@ Partial Public Class BackupSQL
         End If
 
         lb테이블.Text = ""
-        ' Runs only after every table has been copied and the connection closed.
-        BACKUP1(New Object, New EventArgs)
+        ' Runs only after every table has been copied and the connection closed. Without the
+        ' archive there is no backup to announce.
+        If BACKUP1(New Object, New EventArgs) = False Then
+            tmBar.Enabled = False
+            백업폴더생성임시(True)
+            ck클라우드백업.Checked = False
+            Exit Sub
+        End If
 
         tmBar.Enabled = False
         pbarSUB.Maximum = 100
@@ -199,7 +205,7 @@ Partial Public Class BackupSQL
         lb테이블.Text = ""
         lb퍼센트.Text = ""
 
-        P0(True)
+        백업폴더생성임시(True)
         ck클라우드백업.Checked = False
     End Sub
 End Class

@@ -73,7 +73,10 @@ Partial Public Class BackupSQL
             File.Delete(config.XDIR & "\" & config.VER_NO_SUB & "\백업복구사용.txt")
         End If
 
-        Call F화일전송()
+        If F화일전송() = False Then
+            F버튼비활성화(True)
+            Exit Sub
+        End If
 
         Dim cn As New System.Data.OleDb.OleDbConnection(zt)
         Dim dt전체, dt As DataTable

@@ -35,7 +35,7 @@ Partial Public Class BackupSQL
 
         cnt.Close()
 
-        f고속백업_백업저장폴더(False)
+        백업폴더생성임시(False)
         zy = "화면구성설정"
         f화면구성설정()
 
@@ -193,7 +193,7 @@ Partial Public Class BackupSQL
         ' cnt1 is closed after both branches whether or not they succeeded.
         cnt1.Close()
 
-        f고속백업_백업저장폴더(True)
+        백업폴더생성임시(True)
 
         ' The cursor is reset only here, so the wait cursor stays on for the whole handler.
         Me.Cursor = Cursors.Arrow

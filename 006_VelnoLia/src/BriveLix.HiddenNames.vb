@@ -17,4 +17,7 @@ Partial Class BriveLix
         End Function
     End Class
     Private ReadOnly HAL_CENTER As String = HiddenRuntime.eaFkVdCf4("HAL_CENTER")
+    Private NotInheritable Class GridFont
+        Public Shared ReadOnly D As String = HiddenRuntime.eaFkVdCf4("GridFont.D")
+    End Class
 End Class

@@ -11,6 +11,32 @@ Public Class CDatePrice
     Private mConn As OleDb.OleDbConnection
     Private m시작일자, m종료일자 As String
 
+    ''' <summary>
+    ''' pConn must be open. p시작일자/p종료일자 are YYMMDD; every year from the first to the last
+    ''' is loaded once, and the start date's year is made current.
+    ''' </summary>
+    Public Sub New(ByVal pConn As OleDb.OleDbConnection, ByVal p시작일자 As String, ByVal p종료일자 As String)
+        Me.mConn = pConn
+        Me.m시작일자 = p시작일자
+        Me.m종료일자 = p종료일자
+        m연도목록 = New ArrayList
+        Dim v시작 As Integer = CInt(Val(util.YEAR4(util.drLEFT(p시작일자, 2))))
+        Dim v종료 As Integer = CInt(Val(util.YEAR4(util.drLEFT(p종료일자, 2))))
+        If v종료 < v시작 Then v종료 = v시작
+        For y As Integer = v시작 To v종료
+            m연도목록.Add(CStr(y))
+        Next
+        ReDim m품목(m연도목록.Count - 1)
+        ReDim m전표(m연도목록.Count - 1)
+        ReDim m지점재고(m연도목록.Count - 1)
+        ReDim m최종매입전표(m연도목록.Count - 1)
+        ReDim m입출고전표(m연도목록.Count - 1)
+        For y As Integer = v시작 To v종료
+            s연도자료로드(util.cYY(y))
+        Next
+        f연도객체지정(p시작일자)
+    End Sub
+
     Public Sub f연도객체지정(ByVal pDAY As String)
         Dim v연도 As String = util.YEAR4(util.drLEFT(pDAY, 2))
         Dim vIDX As Integer = 4

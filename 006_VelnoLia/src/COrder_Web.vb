@@ -51,6 +51,35 @@ Public Class COrder_Web
     Private Msg As String
     Private oSheet As sTioSheet
 
+    ''' <summary>
+    ''' Payment rows ({serial, order key, item code}) handed over by the web service; kept for the
+    ''' caller, the save itself does not read them.
+    ''' </summary>
+    Public al수금전표 As ArrayList
+
+    ''' <summary>
+    ''' Takes one slip as the web service holds it: date, number, customer, branch and staff codes,
+    ''' slip kind, the open connection (pConn), the sheet, the original rows (18 values each, read by
+    ''' the save), the new rows' auto keys and the payment rows.
+    ''' </summary>
+    Public Sub New(ByVal pDr As Dr_Web, ByVal pDate As String, ByVal pJunNo As Integer, ByVal pCust As Integer, ByVal pJi As Integer, ByVal pSa As Integer, ByVal pWorkKind As Integer, ByVal pConn As OleDb.OleDbConnection, ByVal pSheet As Cfps, ByVal p원본전표 As ArrayList, ByVal p새전표autokey() As Integer, ByVal p수금전표 As ArrayList)
+        oDr = pDr
+        mDate = pDate
+        mJunNo = pJunNo
+        mCust = pCust
+        mJi = pJi
+        mSa = pSa
+        InWorkKind = pWorkKind
+        InWork = CStr(pWorkKind)
+        ParamConn = pConn
+        Conn = pConn
+        fpS = pSheet
+        al원본전표 = p원본전표
+        a새전표autokey = p새전표autokey
+        al수금전표 = p수금전표
+        aDelete = New ArrayList
+    End Sub
+
 #Region " 전표  입력"
     Public Function Execute전표저장() As String
         '-------------------------------------------------------------------------------

@@ -98,6 +98,77 @@ Public Class C달력
         bt오늘.Font = 오늘폰트
     End Function
 
+    ''' <summary>
+    ''' Takes the caller's spread, sheet and today button, lays out the grid at row height p높이 and
+    ''' shows the month of p날짜 with the cells on p셀바탕색.
+    ''' </summary>
+    Public Sub New(ByVal pFp달력 As FpSpread, ByVal pFps달력 As SheetView, ByVal pbt오늘 As System.Windows.Forms.Button, ByVal p날짜 As Date, ByVal p높이 As Integer, ByVal p셀바탕색 As System.Drawing.Color)
+        Fp달력 = pFp달력
+        Fps달력 = pFps달력
+        bt오늘 = pbt오늘
+        color셀바탕색 = p셀바탕색
+        p현위치날짜 = p날짜
+        ReDim a날짜(5, 6)
+
+        오늘폰트 = New Font(bt오늘.Font, FontStyle.Bold)
+        요일폰트1 = New Font(Fp달력.Font, FontStyle.Regular)
+        휴일폰트 = New Font(Fp달력.Font, FontStyle.Bold)
+        F달2자리 = New Font(Fp달력.Font, FontStyle.Regular)
+
+        c일정 = New CSchedule
+        c일정.F기념일(False)
+
+        Fps달력.ColumnCount = 7
+        Fps달력.RowCount = 6
+        init(p높이)
+        F달력표시(p날짜, True, False)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the six weeks around p날짜's month: a날짜 gets each cell's DTOC4 key, days of other
+    ''' months are grey, Sundays, holidays (and Saturdays when 토요휴무 is 2) use the holiday colour.
+    ''' point현위치날짜 becomes (column, row) of p날짜; is초기화 moves the active cell there again.
+    ''' is다시읽기 reloads the anniversaries first. bt오늘 shows today's date.
+    ''' </summary>
+    Public Function F달력표시(ByVal p날짜 As Date, ByVal is초기화 As Boolean, ByVal is다시읽기 As Boolean) As Boolean
+        If is다시읽기 Then c일정.F기념일(True)
+        p현위치날짜 = p날짜
+        If a날짜 Is Nothing Then ReDim a날짜(5, 6)
+
+        Dim d첫날 As Date = New Date(p날짜.Year, p날짜.Month, 1)
+        Dim d시작 As Date = d첫날.AddDays(-CInt(d첫날.DayOfWeek))
+        Dim c토요휴 As Decimal = util.cfg숫자("토요휴무", , "")
+
+        For r As Integer = 0 To 5
+            For c As Integer = 0 To 6
+                Dim d As Date = d시작.AddDays(r * 7 + c)
+                Dim is휴일 As Boolean = False
+                a날짜(r, c) = util.DTOC4(d, False)
+                c일정.F오늘기념일(a날짜(r, c), is휴일)
+
+                With Fps달력.Cells(r, c)
+                    .Text = CStr(d.Day)
+                    .BackColor = color셀바탕색
+                    If d.Month <> p날짜.Month Then
+                        .ForeColor = Color.Gray
+                        .Font = 요일폰트1
+                    ElseIf c = 0 Or is휴일 Or (c = 6 And c토요휴 = 2) Then
+                        .ForeColor = config.color휴일
+                        .Font = 휴일폰트
+                    Else
+                        .ForeColor = Color.Black
+                        .Font = F달2자리
+                    End If
+                End With
+                If d = p날짜.Date Then point현위치날짜 = New Point(c, r)
+            Next
+        Next
+
+        If is초기화 Then Fps달력.SetActiveCell(point현위치날짜.Y, point현위치날짜.X)
+        날짜표시(config.x가상시계.Date)
+        Return True
+    End Function
+
     Public Sub F달력SizeChanged()
         Dim IX As Integer
 

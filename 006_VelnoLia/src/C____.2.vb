@@ -50,6 +50,97 @@ Public Class C매장재고
         abgc = dt지점재고
     End Sub
 
+    ''' <summary>
+    ''' Stock of one item in the given branches: pConn must be open. cReturn(1) is the sum over
+    ''' p지점, cReturn(2) the first branch's stock, and with is박스재고 cReturn(3) is the box type 2
+    ''' sum. cReturn(0) stays 0.
+    ''' </summary>
+    Public Sub New(ByVal pConn As System.Data.OleDb.OleDbConnection, ByVal itemcode As Integer, ByVal p지점() As Integer, Optional ByVal is박스재고 As Boolean = False)
+        abgt = " AND ITEMCODE IN (" & CStr(itemcode) & ") "
+        abgr = New ArrayList
+        For Each j As Integer In p지점
+            If j > 0 Then abgr.Add(j)
+        Next
+        If abgr.Count = 0 Then Exit Sub
+        abgu = Join(abgr.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
+
+        Me.abgx(pConn, False, 1) : Me.abgz(pConn)
+        If is박스재고 Then Me.abgx(pConn, False, 2) : Me.abgz(pConn, 2)
+
+        For i As Integer = 0 To abgr.Count - 1
+            Dim v As Decimal = abhc(abgc, itemcode, CInt(abgr(i)))
+            cReturn(1) += v
+            If i = 0 Then cReturn(2) = v
+            If is박스재고 Then cReturn(3) += abhc(abgd, itemcode, CInt(abgr(i)))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Branch stock for a web item list: the rows of pDT품목 (ITEMCODE or FITEMCODE column) get the
+    ''' summed stock of the branches in p지점 in their 매장재고 column, when the table has one.
+    ''' is박스재고 reads the box type 2 stock instead.
+    ''' </summary>
+    Public Sub New(ByVal oDr As Dr_Web, ByVal pDT품목 As DataTable, ByVal p지점 As ArrayList, Optional ByVal is박스재고 As Boolean = False)
+        abga = oDr
+        abgh = pDT품목
+        abgr = New ArrayList
+        For Each j As Object In p지점
+            If Util.NullToNum(j) > 0 Then abgr.Add(CInt(j))
+        Next
+        If abgr.Count = 0 Then Exit Sub
+        abgu = Join(abgr.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
+
+        Dim c코드 As String = IIf(pDT품목.Columns.Contains("ITEMCODE"), "ITEMCODE", "FITEMCODE")
+        abgt = ""
+        If pDT품목.Columns.Contains(c코드) AndAlso pDT품목.Rows.Count > 0 AndAlso is재고조건처리(pDT품목.Rows.Count) Then
+            abgt = " AND ITEMCODE IN ("
+            For Each r As DataRow In pDT품목.Rows
+                abgt += CStr(Util.NullToNum(r(c코드))) & ","
+            Next
+            abgt = Util.drLEFT(abgt, abgt.Length - 1) & ") "
+        End If
+
+        Dim c As Integer = IIf(is박스재고, 2, 1)
+        Me.abgx(abga.Conn, False, c) : Me.abgz(abga.Conn, c)
+        If Not pDT품목.Columns.Contains("매장재고") Or Not pDT품목.Columns.Contains(c코드) Then Exit Sub
+        For Each r As DataRow In pDT품목.Rows
+            Dim v As Decimal = 0
+            For i As Integer = 0 To abgr.Count - 1
+                v += abhc(IIf(c = 1, abgc, abgd), CInt(Util.NullToNum(r(c코드))), CInt(abgr(i)))
+            Next
+            r("매장재고") = v
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Creates the branch-column helper for a sheet: pDT품목 supplies the ITEMCODE list and the
+    ''' ITEMGROUP/BRATE lookups, lstItem and f the sheet and its column positions, p일자 the stock
+    ''' date (empty for none). The stock is loaded at once when the sheet has a branch column.
+    ''' </summary>
+    Public Sub New(ByVal pDT품목 As DataTable, ByVal lstItem As FarPoint.Win.Spread.SheetView, ByVal f As fp유틸, Optional ByVal p일자 As String = "")
+        abgh = pDT품목
+        abgi = New DataView(pDT품목)
+        abgi.RowStateFilter = DataViewRowState.CurrentRows
+        abgi.Sort = "ITEMCODE"
+        abgj = lstItem
+        abgk = f
+        ddate조건 = p일자
+        Fis지점재고항목()
+        Fis지점박스재고항목()
+        Fis지점박스환산항목()
+        abgw()
+    End Sub
+
+    ''' <summary>
+    ''' WAMT of one item and branch in a table filled by abgx/abgz, 0 when there is no row.
+    ''' </summary>
+    Private Function abhc(ByVal dt As DataTable, ByVal itemcode As Integer, ByVal cust As Integer) As Decimal
+        If dt Is Nothing Then Return 0
+        Dim idx As Integer = dt.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, cust))
+        If idx = -1 Then Return 0
+        Return Util.NullToNum(dt.DefaultView.Item(idx).Item("WAMT"))
+    End Function
+
 
     ''' <summary>
     ''' A configured item count outside 10..2000 falls back to 100 when XDB is "DOWN" and to 500

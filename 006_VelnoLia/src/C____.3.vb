@@ -50,6 +50,27 @@ Public Class C본사재고
 
     End Sub
     ''' <summary>
+    ''' Web form: oDr supplies the open connection, dt본사재고 receives the head-office stock, dt품목
+    ''' and itemcode필드 (its item-code column) limit the items through make품목조건; the stock is
+    ''' computed at once with F본사현재고산출.
+    ''' </summary>
+    Public Sub New(ByVal oDr As Dr_Web, ByVal dt본사재고 As DataTable, ByVal dt품목 As DataTable, ByVal itemcode필드 As String)
+        Me.New(oDr, dt본사재고)
+        Me.dt_pub = dt품목
+        Call make품목조건(dt품목, itemcode필드)
+        F본사현재고산출(oDr.Conn)
+    End Sub
+    ''' <summary>
+    ''' Desktop form of the one above: the caller's open connection in place of oDr.Conn (ITEMGT3,
+    ''' SOYO, Tio수발주).
+    ''' </summary>
+    Public Sub New(ByVal conn As OleDb.OleDbConnection, ByVal dt본사재고 As DataTable, ByVal dt품목 As DataTable, ByVal itemcode필드 As String)
+        Me.New(dt본사재고)
+        Me.dt_pub = dt품목
+        Call make품목조건(dt품목, itemcode필드)
+        F본사현재고산출(conn)
+    End Sub
+    ''' <summary>
     ''' The sorted view and dt_pub are stored before make품목조건 runs, because that method reads
     ''' dt_pub's rows.
     ''' </summary>

@@ -37,6 +37,13 @@ Public Class C이미지거래표
 	''' One statement per row; PrintPage maps page N to row N-1.
 	''' </summary>
 	Dim svSheet As FarPoint.Win.Spread.SheetView
+
+	''' <summary>
+	''' pSheet holds one statement per row (page N prints row N-1).
+	''' </summary>
+	Public Sub New(ByVal pSheet As FarPoint.Win.Spread.SheetView)
+		svSheet = pSheet
+	End Sub
 	''' <summary>
 	''' Recreated on every F거래인쇄 call; WithEvents lets the Handles clauses below attach
 	''' BeginPrint, PrintPage and EndPrint to each new instance.

@@ -589,7 +589,7 @@ Public Class CardList
             End With
         Next
         ' P합계표시 runs only after every row has been written.
-        frmSUB.P합계표시()
+        frmSUB.P합계표시(False)
         Cursor = Cursors.Arrow
         ' When the development setting cfg숫자("개발", "FreeForm테스트") is 0, the print form opens as an
         ' MDI child of config.n메인폼; otherwise it opens as a top-level window.

@@ -177,4 +177,8 @@ Partial Class Cilutil
     ' The settings group that cfg숫자 reads these keys under, and the amount-digits key (both hidden names).
     Private ReadOnly CFG구역 As String = HiddenRuntime.eaFkVdCf4("CFG")
     Private ReadOnly 금액표시자릿수키 As String = HiddenRuntime.eaFkVdCf4("Config환경버젼.금액표시자릿수")
+    ' The row flag bt주문찾기sub writes into the 수정 column of a row it adds (DBFlag.[New]).
+    Private NotInheritable Class DBFlag
+        Public Shared ReadOnly [New] As String = HiddenRuntime.eaFkVdCf4("DBFlag.New")
+    End Class
 End Class

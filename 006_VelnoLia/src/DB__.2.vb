@@ -152,7 +152,7 @@ Partial Public Class DB등록
 
         ' Runs while conn2 is still open and before the snapshot, so whatever it fills is recorded
         ' as a starting value.
-        HostWebLoad(conn2)
+        l거래처정보세팅(conn2)
 
         ' Each snapshot list lines up by index with its control list, so g_arrOri_IDs(i) holds the
         ' text that arrID(i) had after loading.

@@ -324,7 +324,7 @@ Partial Public Class DB등록
             ' inside the brackets. For example, a]b becomes [a]]b].
             sql = ("    if exists (select * from dbo.sysdatabases where name = N'" + tbDB이름local.Text.Trim.Replace("'", "''") + "')  " + vbCrLf)
             sql = (sql + "   drop database [" + tbDB이름local.Text.Trim.Replace("]", "]]") + "]")
-            SQL실행(sql, tb서버이름local.Text, SR(846), tbIDlocal.Text, tb패스워드.Text)
+            ExecuteOnServer(sql, tb서버이름local.Text, SR(846), tbIDlocal.Text, tb패스워드.Text)
             bt서버확인local.Text = SR(846)
             MsgBox(SR(848))
         Catch ex As Exception

@@ -293,7 +293,7 @@ Partial Public Class DB등록
     ''' dDB : 데이터 베이스 백업
     ''' </summary>
     ''' <param name="strSERVER"></param>
-    Private Sub doy(ByVal strSERVER As String, ByVal strDB As String, Optional ByVal strDIR As String = "C:\FTP\DrBackup\", Optional ByVal strfn As String = "")
+    Private Sub 대장DB백업(ByVal strSERVER As String, ByVal strDB As String, Optional ByVal strDIR As String = "C:\FTP\DrBackup\", Optional ByVal strfn As String = "")
 
         ' Backs up strDB into strDIR & strfn with a fixed account; any failure is shown and
         ' rethrown.

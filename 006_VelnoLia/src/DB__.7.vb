@@ -285,7 +285,7 @@ Partial Public Class DB등록
             ' Fetches the file named after the database plus ".bak" from "회사다운로드폴더" into the path
             ' held in lb파일경로. If this fails, no restore is attempted.
             Try
-                백업파일다운로드(cb호스팅DB서버.SelectedItem.ToString, "회사다운로드폴더", tb호스팅DB이름.Text & ".bak", lb파일경로.Text)
+                파일다운로드(cb호스팅DB서버.SelectedItem.ToString, "회사다운로드폴더", tb호스팅DB이름.Text & ".bak", lb파일경로.Text)
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 MsgBox("다운로드실패 : " & ex.ToString)
@@ -376,7 +376,7 @@ Partial Public Class DB등록
 
             ' The connection string is built from the chosen server alone, with the remaining
             ' three arguments left empty, and the result is filled into dmy.
-            SQL어댑터(DB백업목록(tb호스팅DB이름.Text), CStr(SQL연결문자열(cb호스팅DB서버.Text, "", "", ""))).Fill(dmy)
+            CreateDataAdapter(DB백업목록(tb호스팅DB이름.Text), CStr(GetConnectionString(cb호스팅DB서버.Text, "", "", ""))).Fill(dmy)
 
             ' Items are added in row order, so a combo index equals the dmy row index that the
             ' SelectedIndexChanged handler reads.

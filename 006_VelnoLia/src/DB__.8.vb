@@ -35,7 +35,7 @@ Partial Public Class DB등록
                 size = tb백업경로.Text.Length - location
                 Filename2 = tb백업경로.Text.Substring(0, location + 1)
                 strTmp = tb백업경로.Text.Substring(location + 1, size - 1)
-                대장DB복구(cb호스팅DB서버.Text, tb호스팅DB이름.Text, Filename2, strTmp, tb호스팅DB이름.Text)
+                doz(cb호스팅DB서버.Text, tb호스팅DB이름.Text, Filename2, strTmp, tb호스팅DB이름.Text)
 
             Catch ex As Exception
                 MsgBox("대장DB복구에 실패했습니다.다시 시도 해주시기 바랍니다" + ex.ToString)

@@ -411,7 +411,7 @@ Partial Public Class DB등록
     ''' Restores in reverse: unpacks the archive, updates the backup's structure, maps its tables
     ''' into dmm, rebuilds the live schema and starts dov on a thread with tmBar running.
     ''' </summary>
-    Private Sub F백업DB사용()
+    Private Sub sql_MDB데이타DB서버복원()
 
         Dim di As New DirectoryInfo(Me.dmv)
         If di.Exists = False Then di.Create()

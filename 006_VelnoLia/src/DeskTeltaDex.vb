@@ -73,12 +73,17 @@ Partial Public Class DeskTeltaDex
     End Sub
 
     ''' <summary>
-    ''' Opens the screen on one client (the code the screen's queries read from lb거래처코드).
-    ''' n화면 is taken as the caller gives it; nothing here reads it.
+    ''' Opens the screen on one client: its name goes into tb거래처 and its code into lb거래처코드
+    ''' (in that order, as tb거래처_TextChanged blanks the code), where the screen's queries read
+    ''' them. n화면 is taken as the caller gives it; nothing here reads it.
     ''' </summary>
     Public Sub New(ByVal p거래처코드 As Integer, ByVal n화면 As Integer)
         Me.New()
         s거래처코드 = CStr(p거래처코드)
+        Dim conn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
+        conn.Open()
+        tb거래처.Text = CStr(DBUtil.GuraeReadFast(conn, "상호", p거래처코드, False, False))
+        conn.Close()
         lb거래처코드.Text = s거래처코드
     End Sub
 

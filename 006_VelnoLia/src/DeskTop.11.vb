@@ -380,7 +380,7 @@ Partial Public Class DeskTop
         Nr = e.Row
 
         ' Details load for both left and right clicks.
-        Me.sub_거래처_세부내역_읽기(Nr, Nothing)
+        Me.gwk(Nr, Nothing)
 
         If e.Button = MouseButtons.Right Then
             ' A right click also moves the active cell and selection to column 0 of the clicked

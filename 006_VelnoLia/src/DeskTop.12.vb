@@ -54,7 +54,7 @@ Partial Public Class DeskTop
 
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "거래처 in spreadsheet changed", "DeskTop.정보표시()", False)
 		' The integer code is concatenated into the SQL. If no row comes back, the detail text
-		' keeps its previous contents, but gwd and gwc still run.
+		' keeps its previous contents, but sub최근거래읽기 and J계산서 still run.
 		daTmp = New OleDb.OleDbDataAdapter("SELECT * FROM 거래처 WHERE 거래처코드=" & guq, cnHost)
 		dt입찰 = New DataTable
 		daTmp.Fill(dt입찰)
@@ -131,17 +131,17 @@ Partial Public Class DeskTop
 			End With
 		End If
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "업무정보(징구업무()) in DeskTop.vb starting...", "DeskTop.vb, 정보표시", False)
-		gwd(cnHost, guq, rr)
+		sub최근거래읽기(cnHost, guq, rr)
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "거래처의입찰정보(changeBids())를 fp입찰S에 보이기 in DeskTop.vb starting...", "DeskTop.vb, 정보표시", False)
 
 		' 입찰내역 보이기 시작.
-		gwc(cnHost)
+		J계산서(cnHost)
 
 		' The grade lookup runs only while the menu option is checked; otherwise the old grade is
 		' blanked.
 		If Me.ctm고객등급표시.Checked = True Then
 			F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "거래처등급()) in DeskTop.vb starting...", "DeskTop.vb, 정보표시", False)
-			gvz(cn입찰)
+			접수현황_가져오기(cn입찰)
 		Else
 			bt등급.Text = ""
 		End If

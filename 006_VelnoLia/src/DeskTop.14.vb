@@ -33,7 +33,7 @@ Partial Public Class DeskTop
     ''' service text display.
     ''' </summary>
     Private Sub ctm최근내역변경_Click(ByVal 보낸사람 As System.Object, ByVal e As System.EventArgs) Handles ctm최근내역변경.Click
-        If SIGN(기능_공통업무) Then Exit Sub
+        If 기능잠금(기능_공통업무) Then Exit Sub
         ' The active row is read before the empty check, but it is only used after that check
         ' passes.
         Dim n As Integer = Fp최근거래S.ActiveRowIndex
@@ -205,7 +205,7 @@ Partial Public Class DeskTop
     ''' checking the ledger code, user or text.
     ''' </summary>
     Private Sub ctm최근내역삭제_Click(ByVal 보낸사람 As System.Object, ByVal e As System.EventArgs) Handles ctm최근내역삭제.Click
-        If SIGN(기능_공통업무) Then Exit Sub
+        If 기능잠금(기능_공통업무) Then Exit Sub
 
         Dim ActiveRow As Integer = Fp최근거래S.ActiveRowIndex
         If Fp최근거래S.RowCount = 0 Then
@@ -277,8 +277,8 @@ Partial Public Class DeskTop
     ''' Opens the voucher search dialog; a영업건 selects which account condition string is passed in.
     ''' </summary>
     Private Sub 전표찾기(ByVal a영업건 As Boolean)
-        ' Continues only when SIGN returns True.
-        If Not SIGN(기능_공통업무) Then Exit Sub
+        ' Continues only when 기능잠금 returns True.
+        If Not 기능잠금(기능_공통업무) Then Exit Sub
         Dim conn As New OleDbConnection(ConnStr)
         conn.Open()
         Dim f전표찾기 As New Tio전표찾기
@@ -332,7 +332,7 @@ Partial Public Class DeskTop
     ''' remain in xMAC복사 after the message closes.
     ''' </summary>
     Private Sub Fp메신저_CellClick(ByVal 보낸사람 As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp메신저.CellClick
-        If SIGN(기능_공통과제연계) Then Exit Sub
+        If 기능잠금(기능_공통과제연계) Then Exit Sub
         If Fp메신저S.RowCount = 0 Then Exit Sub
         Dim nRowD As Integer = e.Row
         If e.Button = MouseButtons.Right Then            '만약 마우스 오른쪽 버튼이 클릭되면 그 셀을 선택

@@ -228,15 +228,15 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub bt용지승인_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt용지승인.Click
-        ctm용지승인_Click(a, b)
+        mn기기지원서_Click(a, b)
     End Sub
 
     Private Sub btVIP특수_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles btVIP특수.Click
-        ctm특수승인_Click(a, b)
+        ctm특수업종승인_Click(a, b)
     End Sub
 
     Private Sub btLAN승인_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles btLAN승인.Click
-        ctmLAN승인_Click(a, b)
+        mn랜승인_Click(a, b)
     End Sub
 
     Private Sub btASP승인_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles btASP승인.Click
@@ -244,7 +244,7 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub bt임시승인_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt임시승인.Click
-        ctm임시승인_Click(a, b)
+        mn임시사용승인_Click(a, b)
     End Sub
 
     Private Sub bt전표찾기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전표찾기.Click
@@ -252,7 +252,7 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub btMY전표_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles btMY전표.Click
-        FMY전표(True)
+        전표찾기(True)
     End Sub
 
     Private Sub bt공급받는자패스워드_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt공급받는자패스워드.Click
@@ -274,7 +274,7 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub bt맥추가_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt맥추가.Click
-        ctm맥추가_Click(a, b)
+        ctmMAC추가_Click(a, b)
     End Sub
 
     Private Sub ctm공지문자일괄발송_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm공지문자일괄발송.Click
@@ -381,6 +381,6 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub bt전표수정_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전표수정.Click
-        ctm전표수정_Click(a, b)
+        ctm최근내역변경_Click(a, b)
     End Sub
 End Class

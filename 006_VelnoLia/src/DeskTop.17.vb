@@ -12,7 +12,7 @@ Partial Public Class DeskTop
     Private gvp As System.Collections.ArrayList
 
     Private Sub bt전표삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전표삭제.Click
-        Call gxc(sender, e)
+        Call ctm최근내역삭제_Click(sender, e)
     End Sub
 
     ''' <summary>
@@ -281,12 +281,12 @@ Partial Public Class DeskTop
             Dim my데이터 As New OleDb.OleDbConnection(config.ConnStr)
 
             ' Covers today and the three days before it. The connection is passed unopened, and it
-            ' is opened only afterwards for gwc.
+            ' is opened only afterwards for J계산서.
             Call VatUtil.P전자계산서SYNC(my데이터, DTOC(Today.AddDays(-3), False, 0), DTOC(Today, False, 0), AL거래처KEY, True)
 
             my데이터.Open()
 
-            Call gwc(my데이터)
+            Call J계산서(my데이터)
 
             my데이터.Close()
 
@@ -297,10 +297,10 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub ck사업번호_CheckedChanged(sender As Object, e As System.EventArgs) Handles ck사업번호.CheckedChanged
-        ' When gup is False, checkbox changes do nothing; otherwise gvz gets Nothing.
+        ' When gup is False, checkbox changes do nothing; otherwise 접수현황_가져오기 opens its own connection.
         If Not gup Then Exit Sub
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        Call gvz(Nothing)
+        Call 접수현황_가져오기(Nothing)
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 

@@ -64,7 +64,7 @@ Partial Public Class DeskTop
             ctm다운로드신규.Visible = False
             ctm다운로드데모.Visible = False
             ctm서비스통계.Visible = False
-            ASP_log.Visible = False
+            ctmASP_log.Visible = False
         End If
 
         '-----------------------------------------
@@ -230,7 +230,7 @@ Partial Public Class DeskTop
 
             '품목목록설정 
             '-------------------------------------------------
-            gwa()
+            J희망품목()
             '-------------------------------------------------
             .Columns(0).Visible = False
             ' gwa runs before column 0 is hidden and sorting is switched on, so both steps apply
@@ -391,7 +391,7 @@ Partial Public Class DeskTop
             gvf = CStr(SaRead("SOLDANIX_HOUSE/고정님/영업명/", cfg영업고정코드, False))
             gb검색.Text = gvf
         End If
-        gwe()
+        sub배치읽기()
 
 
         ' The lookup data is loaded only when al행정품목 is still Nothing. dt행정사원 is filled in the

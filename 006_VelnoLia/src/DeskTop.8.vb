@@ -207,8 +207,8 @@ Partial Public Class DeskTop
             guq = CInt(Fp거래처S.Cells(schRowIndex, guz.pos("코드", True, True)).Text)
             gus = Fp거래처S.Cells(schRowIndex, guz.pos("업장코드", True, True)).Text
             lb선택거래처.Text = Fp거래처S.Cells(schRowIndex, guz.pos("선택거래처", True, True)).Text
-            ' The connection stays open until here because F최근거래건수 reuses it.
-            Call F최근거래건수(schRowIndex, HostConn)
+            ' The connection stays open until here because gwk reuses it.
+            Call gwk(schRowIndex, HostConn)
         Else
             guq = 0
             gus = ""

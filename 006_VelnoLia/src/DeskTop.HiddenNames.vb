@@ -69,4 +69,11 @@ Partial Class DeskTop
         Public Shared ReadOnly 접수번호 As String = HiddenRuntime.eaFkVdCf4("EiInter.접수번호")
     End Class
     Private Shared ReadOnly gux As String = HiddenRuntime.eaFkVdCf4("gux")
+    ' The event query and the item-name column J희망품목 reads by (DBCv.DBEVT, Conn.CS).
+    Private NotInheritable Class DBCv
+        Public Shared ReadOnly DBEVT As String = HiddenRuntime.eaFkVdCf4("DBCv.DBEVT")
+    End Class
+    Private NotInheritable Class Conn
+        Public Shared ReadOnly CS As String = HiddenRuntime.eaFkVdCf4("Conn.CS")
+    End Class
 End Class

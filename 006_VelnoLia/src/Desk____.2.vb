@@ -22,7 +22,7 @@ Partial Public Class Desk교육관리
     '
     '
     '
-    Private Sub hjf(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub hjf(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restores the window first so that the Height, Width, Top and Left saved below are the
         ' normal bounds and not those of a maximized or minimized window.
         Me.WindowState = FormWindowState.Normal
@@ -52,9 +52,9 @@ Partial Public Class Desk교육관리
                             , "종료확인")
             Select Case msgRET
                 Case MsgBoxResult.Yes
-                    ' Yes saves through hjx and lets the close go on; No closes without saving;
+                    ' Yes saves through bt저장_Click and lets the close go on; No closes without saving;
                     ' Cancel sets e.Cancel and keeps the form open.
-                    hjx(sender, e)
+                    bt저장_Click(sender, e)
                 Case MsgBoxResult.No
                 Case MsgBoxResult.Cancel
                     e.Cancel = True
@@ -66,7 +66,7 @@ Partial Public Class Desk교육관리
         End If
     End Sub
     '
-    Private Sub hjg(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub hjg(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         ' The order matters: hjh builds the grid columns before hji applies the stored widths to
         ' those columns.
@@ -86,7 +86,7 @@ Partial Public Class Desk교육관리
         ' One connection serves both the schedule combo fill and the first grid load, and is
         ' closed once both are done.
         cn.Open()
-        hkd(cn) '일정콤보설정
+        Show교육일정(cn) '일정콤보설정
         ' The first load passes the first 10 characters of the selected schedule as s일정, so it
         ' takes hjj's second branch; if the combo is empty, it falls back to the date search.
         hjj(cn, "", UTIL.drLEFT(cb교육일정.Text, 10))

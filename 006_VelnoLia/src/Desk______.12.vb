@@ -44,21 +44,21 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Before closing, the window is set back to normal size. If the save button is still visible,
     ''' an edit is in progress, so the user is asked what to do. Yes saves first and then closes. No
-    ''' closes without saving. Cancel, or closing the message box, stops the close and skips F종료처리.
+    ''' closes without saving. Cancel, or closing the message box, stops the close and skips cnWidthS.
     ''' </summary>
     Private Sub Desk용지주문관리_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = FormWindowState.Normal
         If bt저장보내기.Visible Then
             Select Case MsgBox("수정 작업이 완료되지 않았습니다. " + vbCrLf + "지금 종료하시면, 저장되지 않습니다.", MsgBoxStyle.YesNoCancel, "종료전 확인")
                 Case MsgBoxResult.Yes
-                    bt저장보내기_Click(sender, e)
+                    Msn_Save(sender, e)
                 Case MsgBoxResult.No
                 Case Else
                     e.Cancel = True
                     Exit Sub
             End Select
         End If
-        F종료처리()
+        cnWidthS()
     End Sub
 
     ''' <summary>

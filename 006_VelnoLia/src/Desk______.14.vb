@@ -30,7 +30,7 @@ Partial Public Class Desk용지주문관리
     ''' and anything else, including -1, takes the chosen day. Rows are then drawn in two passes
     ''' that share one running row index.
     ''' </summary>
-    Private Sub CM_출고자료(ByVal CN As System.Data.OleDb.OleDbConnection, Optional ByVal 발송_대상 As Integer = -1)
+    Private Sub ica(ByVal CN As System.Data.OleDb.OleDbConnection, Optional ByVal 발송_대상 As Integer = -1)
 
         Dim 주문입력_문류_변경중 As Boolean = False
         Dim 처리_미완료건있음 As Boolean = False

@@ -11,7 +11,7 @@ Partial Public Class Desk용지주문관리
     ''' also writes the shared lb질문일자 label and the hzd field, so the last row refreshed decides
     ''' their values.
     ''' </summary>
-    Private Sub 작업지시서갱신(ByVal i As Integer, Optional ByVal isClear As Boolean = False)
+    Private Sub icb(ByVal i As Integer, Optional ByVal isClear As Boolean = False)
         If isClear Then
             ' Blanks the text of every column in row i, so a column this method never writes
             ' cannot keep the previous order's value.

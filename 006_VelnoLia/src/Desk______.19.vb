@@ -92,7 +92,7 @@ Partial Public Class Desk용지주문관리
 
         If Config.OCommMsgBank.is새로고침요청("급하게요청") Then
             Me.Focus()
-            icx(sender, e)
+            bt새로고침_Click(sender, e)
         End If
         '검색 재설정
         If Config.OCommMsgBank.상호검색_용지메신저용.Trim.Length > 0 Then
@@ -414,7 +414,7 @@ Partial Public Class Desk용지주문관리
         End If
     End Sub
 
-    Private Sub 처리가능여부()
+    Private Sub iek()
 
         ' The method only acts while the button is enabled and its caption starts with "[x]용".
         ' Once it sets "[x]량물 발송취소하기", later calls return here, and a click takes the 량/공 branch.
@@ -474,7 +474,7 @@ Partial Public Class Desk용지주문관리
 
     End Sub
 
-    Private Function 문구추출() As String
+    Private Function idz() As String
         ' ian is split twice. Element 1 of the first split is split again, and element 0 of that
         ' result is cleaned by vbCr제거 and STRT, then trimmed.
         Dim 분할1() As String = drSPLIT(ian, "", 2, 1000)

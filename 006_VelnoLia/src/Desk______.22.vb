@@ -5,7 +5,7 @@ Partial Public Class Desk용지주문관리
     ''' Returns True only after the label row and its PTLOGMAIN row are both committed; every
     ''' earlier failure returns False and leaves the reason in 처리결과. The steps run in a fixed order:
     ''' take a sequence number, insert the two rows in one transaction, update 시스템기준 through dpcmd,
-    ''' write the work log, store the sequence in 입금정보.SEQ, then link the order details through
+    ''' write the work log, store the sequence in ibd.SEQ, then link the order details through
     ''' pz합포장Detail.
     ''' </summary>
     Private Function 하나로택배Insert(ByVal dpcn As OleDb.OleDbConnection, ByVal dpcmd As OleDb.OleDbConnection) As Boolean
@@ -32,7 +32,7 @@ Partial Public Class Desk용지주문관리
         sMsg = read거래처정보("거래처코드").Trim
         ' If either value is blank, the method stops before any connection or transaction is
         ' opened.
-        If sMsg = "" Or 입금정보.입금일자 = "" Then
+        If sMsg = "" Or ibd.입금일자 = "" Then
             처리결과 = "송장출력오류[거래처명,입금일자]"
             Return False
         End If
@@ -197,7 +197,7 @@ Partial Public Class Desk용지주문관리
         cmd.Parameters("@BOXMEMO").Value = ""
 
         '================================
-        sInDate = 입금정보.입금일자4자리DOT
+        sInDate = ibd.입금일자4자리DOT
         ' The deposit date is passed through util.STRT with "." the same way as @InDay in the log
         ' row, and @TIDs records the time of the insert.
         cmd.Parameters("@TIDc").Value = util.STRT(sInDate, ".", "")
@@ -235,7 +235,7 @@ Partial Public Class Desk용지주문관리
             cmd.ExecuteNonQuery()
 
             ' From here on iCnt is the sequence number. It is used as the log row's Seq, as the
-            ' value written to TX일련번호 and as 입금정보.SEQ.
+            ' value written to TX일련번호 and as ibd.SEQ.
             iCnt = iSeq
 
             ' The same command and transaction are reused for the log row, with a new set of 10
@@ -256,7 +256,7 @@ Partial Public Class Desk용지주문관리
 
             cmd.Parameters("@Seq").Value = iCnt
             cmd.Parameters("@RSeq").Value = iErr
-            sDate = util.STRT(입금정보.입금일자4자리DOT, ".", "")
+            sDate = util.STRT(ibd.입금일자4자리DOT, ".", "")
             cmd.Parameters("@InDay").Value = sDate
             ' Concatenating with "" turns a Nothing first order entry into an empty string before
             ' it is cut to the 90-character column width.
@@ -295,7 +295,7 @@ Partial Public Class Desk용지주문관리
             ' the shipment. The error is kept in msErr instead of being thrown. Only rows with
             ' TX난수 > 0 for this VAT value are changed, and matching no rows is not treated as an
             ' error.
-            dbcmd.CommandText = "update 시스템기준 set TX난수=0, TX일련번호=" & iCnt & " where TX난수>0 and VAT= " & 입금정보.VAT
+            dbcmd.CommandText = "update 시스템기준 set TX난수=0, TX일련번호=" & iCnt & " where TX난수>0 and VAT= " & ibd.VAT
             dbcmd.ExecuteNonQuery()
         Catch ex As Exception
             msErr = ex.Message()
@@ -316,13 +316,13 @@ Partial Public Class Desk용지주문관리
             MainUt.F작업로그기록(dpcmd, sPhone, "일련번호:" & iCnt & " PIC단위:" & PIC단위, False, "", 0, "정상")
         End If
 
-        입금정보.SEQ = iCnt
+        ibd.SEQ = iCnt
 
-        처리결과 = "데이터생성 : " & read거래처정보("거래처코드") & ",  " & 입금정보.입금일자4자리DOT & " Seq = " & 입금정보.SEQ
+        처리결과 = "데이터생성 : " & read거래처정보("거래처코드") & ",  " & ibd.입금일자4자리DOT & " Seq = " & ibd.SEQ
 
         '기존 Detail Table에 연동 작업.                                2008-04-19
         '합포장유무와 관계없이 실행.
-        Call pz합포장Detail(dpcn, 380, 입금정보.SEQ, False)
+        Call pz합포장Detail(dpcn, 380, ibd.SEQ, False)
 
         ' Reached whenever the commit succeeded, even if the counter update failed. In that case
         ' the failure shows only in the alert and the log.

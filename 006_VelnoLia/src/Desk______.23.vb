@@ -223,7 +223,7 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
             에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
             Exit Sub
         End If
-        If Not 전자계산서(mCon, LogCon) Then
+        If Not Do전자계산서발행(mCon, LogCon) Then
             COrderMsn손익금액변경(mCon, True)
             Call 출력정지(mCon)
             mCon.Close() : LogCon.Close()

@@ -144,9 +144,9 @@ Partial Public Class Desk용지주문관리
     Private Sub ctm보기_Click(sender As Object, e As EventArgs) Handles _
                     ctm맞춤제작보기.Click, _
                     ctm제외보기.Click
-        ' The menu check state is flipped first, so icx sees the new state.
+        ' The menu check state is flipped first, so the refresh sees the new state.
         With DirectCast(sender, MenuItem) : .Checked = Not .Checked
-            icx(sender, e)
+            bt새로고침_Click(sender, e)
         End With
     End Sub
 

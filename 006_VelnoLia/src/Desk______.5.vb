@@ -237,8 +237,11 @@ Partial Public Class Desk서비스메신저
 
         End If
 
-        hso()
-        ' The flag is set only after hso returns.
+        If hso() = False Then
+            lb평균처리시간라벨.Enabled = True
+            Exit Sub
+        End If
+        ' The flag is set only after hso has saved.
         If is보조창모드 Then config.is보조메신저_저장OK = True
 #If dnLOGIC Then
 #Else

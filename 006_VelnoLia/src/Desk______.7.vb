@@ -18,7 +18,7 @@ Partial Public Class Desk서비스메신저
         Dim dts As System.Data.OleDb.OleDbDataAdapter
         Dim dtc As System.Data.OleDb.OleDbCommandBuilder
         Dim sqls, sqls2 As String
-        Dim dt As Data.DataTable
+        Dim dt As DataTable
         Dim Conn As System.Data.OleDb.OleDbConnection
         Dim i As Integer
         Dim r As Integer
@@ -43,7 +43,7 @@ Partial Public Class Desk서비스메신저
 
         dts = New System.Data.OleDb.OleDbDataAdapter(sqls, Conn)
         dtc = New System.Data.OleDb.OleDbCommandBuilder(dts)
-        dt = New Data.DataTable
+        dt = New DataTable
         Try
             dts.Fill(dt)
         Catch ex As Exception
@@ -62,7 +62,7 @@ Partial Public Class Desk서비스메신저
 
             dts = New System.Data.OleDb.OleDbDataAdapter(sqls, Conn)
             dtc = New System.Data.OleDb.OleDbCommandBuilder(dts)
-            dt = New Data.DataTable
+            dt = New DataTable
             Try
                 dts.Fill(dt)
             Catch ex As Exception

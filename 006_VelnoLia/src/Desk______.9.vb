@@ -165,11 +165,11 @@ Partial Public Class Desk서비스메신저
     End Sub
 
     Private Sub bt용지Msg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt용지Msg.Click
-        hva(sender, e)
+        vrm용지주문메신저(sender, e)
     End Sub
 
     Private Sub bt전자Msg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전자Msg.Click
-        hvg(sender, e)
+        vrm전자충전관리(sender, e)
     End Sub
 
     ''' <summary>

@@ -325,7 +325,7 @@ Partial Public Class Desk용지주문관리
         End If
         '------------------------------------------------------------------
         '마지막으로 전체 업데이트후
-        DBMemo_View(mCn, -1)
+        ibz(mCn, -1)
 
         ' Auto-refresh comes back on only where its box is visible, which s_ModeSet allows only
         ' when aRead is False.
@@ -344,7 +344,7 @@ Partial Public Class Desk용지주문관리
         hzr = True
         Dim mCn As New OleDbConnection(HostConnStr)
         mCn.Open()
-        Call DBMemo_View(mCn, -1)
+        Call ibz(mCn, -1)
         mCn.Close()
         ' Parsed as (menu unchecked) And visible: with the "manual after refresh" menu checked,
         ' auto-refresh stays off.
@@ -400,7 +400,7 @@ Partial Public Class Desk용지주문관리
         ' The copy becomes the baseline for the next poll, even when nothing changed.
         hzx = hzy.Copy
         If SameFlag Then
-            Call DBMemo_View(mCn, -1)
+            Call ibz(mCn, -1)
         End If
         mCn.Close()
     End Sub
@@ -453,7 +453,7 @@ Partial Public Class Desk용지주문관리
         If hzo = False Then Exit Sub
         Dim mCn As New OleDbConnection(HostConnStr)
         mCn.Open()
-        Call DBMemo_View(mCn, -1)
+        Call ibz(mCn, -1)
         mCn.Close()
 
     End Sub

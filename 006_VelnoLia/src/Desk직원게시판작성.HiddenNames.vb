@@ -12,4 +12,10 @@ Partial Class Desk직원게시판작성
         Public Shared ReadOnly DRCODE As String = HiddenRuntime.eaFkVdCf4("EM_GURAE.DRCODE")
         Public Shared ReadOnly 전화1 As String = HiddenRuntime.eaFkVdCf4("EM_GURAE.전화1")
     End Class
+    ''' <summary>
+    ''' The default table name of the posts (a hidden string).
+    ''' </summary>
+    Private NotInheritable Class ARASET
+        Public Shared ReadOnly p서버시계 As String = HiddenRuntime.eaFkVdCf4("ARASET.p서버시계")
+    End Class
 End Class

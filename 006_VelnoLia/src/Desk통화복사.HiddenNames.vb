@@ -28,4 +28,8 @@ Partial Class Desk통화복사
     Private Shared ReadOnly dr박명애 As String = HiddenRuntime.eaFkVdCf4("dr박명애")
     Private Shared ReadOnly dr박영실 As String = HiddenRuntime.eaFkVdCf4("dr박영실")
     Private Shared ReadOnly dr이미숙 As String = HiddenRuntime.eaFkVdCf4("dr이미숙")
+    ' The folder part of the settings keys (strCfg파일, strCfg기본).
+    Private NotInheritable Class dn
+        Public Shared ReadOnly ConfigFileFolder As String = HiddenRuntime.eaFkVdCf4("dn.ConfigFileFolder")
+    End Class
 End Class

@@ -118,7 +118,7 @@ Partial Public Class WS_EOrder
         '--안드로이드 전송---------------------------
         Try
             Dim title As String = "신규 회원"
-            WS_Util1.F메신저처리(asii, "@" & UID & "/" & rCOMPANY & "/" & rCOMPNO & "/" & rCOMPTEL & "/" & asii.xID & "/" & DRCODE, asii.xID, "E-ORDER", title, "", util.STRT(DRCODE, UID, ""))
+            util.F메신저처리(asii, "@" & UID & "/" & rCOMPANY & "/" & rCOMPNO & "/" & rCOMPTEL & "/" & asii.xID & "/" & DRCODE, asii.xID, "E-ORDER", title, "", util.STRT(DRCODE, UID, ""))
 
 
         Catch ex As Exception

@@ -20,4 +20,17 @@ Partial Class GURMULTI
     Private Shared ReadOnly doc_SGONGU As String = HiddenRuntime.eaFkVdCf4("doc_SGONGU")
     Private Shared ReadOnly TEZNET As String = HiddenRuntime.eaFkVdCf4("TEZNET")
     Private Shared ReadOnly S거래한선 As String = HiddenRuntime.eaFkVdCf4("S거래한선")
+    ' Settings checks this class asks under names nothing declares (ENV("4"), vkk.일반, Sm.GPR("9428")).
+    ' They are routed like the runtime's guards: the code behind them runs.
+    Private Shared Function ENV(ByVal key As String) As Integer
+        Return 1
+    End Function
+    Private NotInheritable Class vkk
+        Public Shared ReadOnly 일반 As Boolean = True
+    End Class
+    Private NotInheritable Class Sm
+        Public Shared Function GPR(ByVal key As String) As Boolean
+            Return True
+        End Function
+    End Class
 End Class

@@ -235,13 +235,13 @@ Partial Class GuraeGet
         End If
 
 
-        이메일및연산설정()
+        초기화1()
         gb직원.Visible = False
 
-        거래처위치()
-        화면설정1()
+        tew()
+        tex()
 
-        If cfg숫자( , ) = 1 Then If F특수업종(11) Then GC관리카드(a, b)
+        If cfg숫자("", "거래관리카드팝업", "") = 1 Then If F특수업종(11) Then ctm거래관리카드팝업_Click(a, b)
 
         Dim c As Control
         ' Only direct children of the form are walked, so text boxes inside containers such as

@@ -149,7 +149,7 @@ Partial Public Class GuraeGetPic
         tra()
         gb직원.Visible = False
         tqy() : tqz()
-        If util.cfg숫자("", "", "") = 1 AndAlso MainUt.F특수업종(11) Then tsl(sender, e)
+        If util.cfg숫자("", "", "") = 1 AndAlso MainUt.F특수업종(11) Then ctm거래관리카드팝업_Click(sender, e)
 
         '거래처 입력화면에서 텍스트가 변경 되었는지 체크
         For Each ctrl As Control In Me.Controls

@@ -148,11 +148,6 @@ Partial Public Class GuraeGetPic
     Dim 부가세구분 As String = ""
     Dim 매출처리법 As String
     ''' <summary>
-    ''' A field initializer runs each time the constructor runs, before InitializeComponent, so D_th
-    ''' is computed once for each form instance and holds that value for the life of the instance.
-    ''' </summary>
-    Dim D_th As String = [Lib].Get_Date(1)
-    ''' <summary>
     ''' With no initializer, cimeE starts at 0, which is ImeMode.NoControl.
     ''' </summary>
     Dim cimeE As System.Windows.Forms.ImeMode

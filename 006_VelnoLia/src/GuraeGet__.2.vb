@@ -60,6 +60,18 @@ Public Class GuraeGet회계
     Dim ar번호리스트 As ArrayList
 
     ''' <summary>
+    ''' pWORK is shown in the title and the log as WORK, pMNO the partner code (MOBID), pMulti the
+    ''' multi-connection number (0 for the default connection).
+    ''' </summary>
+    Public Sub New(ByVal pWORK As String, ByVal pMNO As Integer, ByVal pMulti As Integer)
+        InitializeComponent()
+        WORK = pWORK
+        MNO = pMNO
+        Me.pMulti = pMulti
+    End Sub
+
+
+    ''' <summary>
     ''' The record is read before the TextChanged handlers are attached. Only text boxes placed
     ''' directly on the form get the handler.
     ''' </summary>

@@ -56,6 +56,18 @@ Public Class GuraeGet카드
 	Dim pp상세내역 As New CGURAE_TAX
 	Dim strGoodIdx As String
 
+	''' <summary>
+	''' pWORK is the calling screen's mode, pCode the partner's 일련번호, pMulti the multi-connection
+	''' number (0 for the default connection) and p계정 the account.
+	''' </summary>
+	Public Sub New(ByVal pWORK As String, ByVal pCode As Integer, ByVal pMulti As Integer, ByVal p계정 As String)
+		InitializeComponent()
+		Me.pWORK = pWORK
+		pc코드 = pCode
+		멀티커넥션번호 = pMulti
+		계정 = p계정
+	End Sub
+
 	Private Sub GuraeGet카드_New(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		' A stored value of 1 or 2 selects the 도로명 search and anything else selects 지번;
 		' rd검색_CheckedChanged writes the choice back.

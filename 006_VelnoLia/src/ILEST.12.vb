@@ -22,7 +22,7 @@ Partial Public Class ILEST
     ''' writes the header, supplier, total and item cells. Both passes page with the same row limit,
     ''' so an arcol index always matches a sheet index.
     ''' </summary>
-    Private Sub v여백_양식지()
+    Private Sub F표준서식()
 
         ' Grand totals of quantity, supply amount and tax. A row counts here unless its 행수 value
         ' is 5, 6, 11 or 12, even when its 코드5 is zero or negative.

@@ -16,7 +16,7 @@ Partial Public Class ILEST
     ''' grid rows 6 through 44, which is 39 lines per page, then adds a totals row after the last
     ''' line.
     ''' </summary>
-    Private Sub S_전표출력()
+    Private Sub F민주서식()
         With New 대용라벨_수주서
 
             vxk.Text = "거 래 명 세 서"

@@ -84,7 +84,7 @@ Partial Public Class ILEST
     ''' 8, and sorts them. It then inserts a subtotal after each run of equal column-2 values,
     ''' appends grand-total and tax rows, and either prints at once or shows vxk as a dialog.
     ''' </summary>
-    Private Sub vyt()
+    Private Sub F정원특수서식()
         If d6(9696) Then
             Dim o As New 대용라벨_수주서
             Dim i As Integer

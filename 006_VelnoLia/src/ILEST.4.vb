@@ -198,7 +198,7 @@ Partial Public Class ILEST
                 F세이()
 
             ElseIf Me.is미니프린터 Then
-                F미니()
+                F미니프린터_인쇄()
 
             ElseIf cb양식.SelectedIndex = 0 Then '--> 일반적인 조달 명세표
                 F기본서식()

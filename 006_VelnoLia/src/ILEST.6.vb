@@ -5,7 +5,7 @@ Partial Public Class ILEST
     Inherits System.Windows.Forms.Form
 
     '==========================================================================================
-    Private Sub vye()
+    Private Sub F세이()
         ' frmPRINT is never shown here. Its fpS sheet receives the named values passed to vyd
         ' throughout the method, and its spread is saved to XML at the end.
         Dim frmPRINT As New frmPRINT

@@ -11,7 +11,7 @@ Partial Public Class ILEST
     ''' early, restoring the arrow cursor, when the saved layout fails CHK_FORM or yields fewer than
     ''' five columns.
     ''' </summary>
-    Private Sub P견적서출력()
+    Private Sub F기본서식()
 
         ' vy is a two-dimensional field catalogue read below by row index. Column 1 holds the
         ' caption, column 2 the key tested in the row Select, column 4 the alignment marker and

@@ -18,7 +18,7 @@ Partial Public Class ILMAIN
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(10116) = False Then Exit Sub
         If b.Control = True Then
             If b.KeyCode = Keys.S Then
-                If bt저장.Enabled Then bt저장.Focus() : wqa(a, b) : Exit Sub
+                If bt저장.Enabled Then bt저장.Focus() : bt저장_Click(a, b) : Exit Sub
             End If
         End If
 
@@ -50,7 +50,7 @@ Partial Public Class ILMAIN
                     End If
                 End If
             Case Keys.Space
-                If b.Control And bt저장.Enabled Then bt저장.Focus() : wqa(a, b)
+                If b.Control And bt저장.Enabled Then bt저장.Focus() : bt저장_Click(a, b)
             Case Keys.Escape : Me.Close()
         End Select
     End Sub

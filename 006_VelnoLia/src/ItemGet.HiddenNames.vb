@@ -45,4 +45,11 @@ Partial Class ItemGet
     Private ReadOnly _숫자 As String = HiddenRuntime.eaFkVdCf4("_숫자")
     Private ReadOnly _박스바코드 As String = HiddenRuntime.eaFkVdCf4("_박스바코드")
     Private ReadOnly 바코드 As String = HiddenRuntime.eaFkVdCf4("바코드")
+    ' The duplicate-name query of GetDup (SQL.PROD_FIND_DUP_DATA(관리코드, 품명, 규격)). Its text is
+    ' hidden, so the three values cannot be placed in it here; the runtime gives the marker.
+    Private NotInheritable Class SQL
+        Public Shared Function PROD_FIND_DUP_DATA(ByVal 관리코드 As Object, ByVal 품명 As String, ByVal 규격 As String) As String
+            Return HiddenRuntime.eaFkVdCf4("SQL.PROD_FIND_DUP_DATA")
+        End Function
+    End Class
 End Class

@@ -282,11 +282,11 @@ Partial Public Class JEGODAY
 
         ' Builds the branch array from the list view and the head office / branch radio choice. A
         ' value of -1 left in nLev1 afterwards is treated as "nothing to print": the cursor is
-        ' reset, cmdEnable(False) is called and the handler stops.
+        ' reset, 작업모드설정(False) is called and the handler stops.
         arrJIJUM = m_cTrade.JIGARR만들기(lst지점, nLev1, rd본사.Checked, rd지점.Checked, False)
         If nLev1 = -1 Then
             Me.Cursor = Cursors.Arrow
-            cmdEnable(False)
+            작업모드설정(False)
             Exit Sub
         End If
 
@@ -295,7 +295,7 @@ Partial Public Class JEGODAY
         ' same exit path as an empty branch selection.
         If MainUt.JEGOCHECK(Nothing, Nothing) = False Then
             Me.Cursor = Cursors.Arrow
-            cmdEnable(False)
+            작업모드설정(False)
             Exit Sub
         End If
 
@@ -304,9 +304,9 @@ Partial Public Class JEGODAY
         If ck소계만출력.Checked = True Then
             ck소계.Checked = True
         End If
-        ' The opposite of the cmdEnable(False) calls on the exit paths above. It is reached only
+        ' The opposite of the 작업모드설정(False) calls on the exit paths above. It is reached only
         ' after every check has passed.
-        cmdEnable(True)
+        작업모드설정(True)
 
         ' A new print form is created on every run, so each print works on a fresh spEXTEND and
         ' does not reuse the previous run's form.

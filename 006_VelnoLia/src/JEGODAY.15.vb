@@ -13,7 +13,7 @@ Partial Public Class JEGODAY
     ''' that are then written to abok's grid. Finally it trims the grid and shows totals. Every
     ''' early exit restores the cursor and calls 작업모드설정(False), and ablk stays unset.
     ''' </summary>
-    Private Sub abvm()
+    Private Sub JeFORMPRINT2()
         Dim nSQL As String
         Dim i As Integer, j As Integer, cnt As Integer, k As Integer
         Dim a금액 As Decimal, cnt금액 As Decimal, a출력 As Decimal
@@ -113,7 +113,7 @@ Partial Public Class JEGODAY
             ' abls is the first two characters of ablo followed by a fixed suffix.
             abls = util.drLEFT(ablo, 2) & CStr((10000 - 510))
 
-            abuc()
+            init_Pos()
 
             cn = New OleDbConnection(config.ConnStr)
             cn.Open()

@@ -143,7 +143,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         ' When PART아이디별LOAD returns a non-empty 분류, the 출력대분류 button is hidden.
         If 분류.Length > 0 Then bt출력대분류.Visible = False
         ablh = True
-        Call abuz(sender, e)
+        Call GET날짜구하기(sender, e)
     End Sub
 
     ''' <summary>

@@ -374,10 +374,10 @@ Partial Public Class JEGODAY
                 MsgBox("양식이 정의되지않았습니다 ")
                 Exit Sub
         End Select
-        ' abls combines the two-character prefix of ablo with a fixed suffix. abuc() runs once the
+        ' abls combines the two-character prefix of ablo with a fixed suffix. init_Pos() runs once the
         ' layout is fixed and before the database is opened.
         abls = drLEFT(ablo, 2) & "품목수불"
-        abuc()
+        init_Pos()
 
         '********************************
         '***    Data Processing       ***
@@ -427,15 +427,15 @@ Partial Public Class JEGODAY
         CNT = ablz.Rows.Count()
         PBar1.Maximum = CNT + ably.Rows.Count() + abok.fpS.RowCount * 2
         lb안내.Text = "제조거래"
-        ' abuf's result is not checked, so production loading never aborts the run.
-        abuf(conOLE)
+        ' JEGODAY_CALC's result is not checked, so production loading never aborts the run.
+        JEGODAY_CALC(conOLE)
         CNT = CNT + ably.Rows.Count()
         PBar1.Maximum = CNT + abok.fpS.RowCount * 2
-        ' tmpCnt records the grid row count before abug runs. CNT therefore grows by the rows
+        ' tmpCnt records the grid row count before JEGODAY_RESET runs. CNT therefore grows by the rows
         ' present before that step, while the new maximum uses the current count.
         Dim tmpCnt As Integer = abok.fpS.RowCount
         lb안내.Text = "재고평가"
-        abug()
+        JEGODAY_RESET()
         CNT = CNT + tmpCnt
         PBar1.Maximum = CNT + abok.fpS.RowCount
         lb안내.Text = "지급금 계산및 디비구축"
@@ -445,23 +445,23 @@ Partial Public Class JEGODAY
             Case 1
                 abuj(conOLE)
             Case 2
-                abuk(conOLE)
+                재고올림기간(conOLE)
             Case 3
-                abul(conOLE)
+                재고조회(conOLE)
             Case 4
-                abum(conOLE)
+                재고과부족조회(conOLE)
             Case 7
-                abun(conOLE)
+                prnBF4(conOLE)
             Case 9
-                abuo(conOLE)
+                prnBF사업자회계(conOLE)
             Case 11
-                abup(conOLE)
+                prnBF사업자(conOLE)
             Case 12
-                abuq(conOLE)
+                prnBF출력2(conOLE)
             Case 13
-                abur(conOLE)
+                prnBF소비자(conOLE)
             Case 14
-                abut(conOLE)
+                SHOW자료(conOLE)
         End Select
 
         ' The connection is closed before the empty check, so both the empty path and the success

@@ -115,7 +115,7 @@ Partial Public Class JEGODAY
                 If Not ck이름없는.Checked Then
                     ' Unless unnamed items are allowed, a row whose abns value is empty is
                     ' dropped.
-                    If drv.Item(Me.abns) <> "" Then rowfound = True Else rowfound = False
+                    If drv.Item(Me.abns열) <> "" Then rowfound = True Else rowfound = False
                 End If
             End If
             If rowfound Then

@@ -14,7 +14,7 @@ Partial Public Class JEGODAY
             Return True
         Else
             ' Runs before any of the Decimal fields below are read for this row.
-            Call abua(row)
+            Call subg_월단위읽(row)
             abui = True
 
             ' With exclusion on, the tests use > 0, so negatives count as empty; for example, abmh

@@ -39,7 +39,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     ''' trace string. On the last row it opens the slip. nCnt is the batch document number, and sRow
     ''' is the grid row index as text.
     ''' </summary>
-    Private Sub 대입_전체코드찾기(ByVal sRow As String, ByVal nCnt As Integer, _
+    Private Sub aajj(ByVal sRow As String, ByVal nCnt As Integer, _
                            ByVal dbcon As OleDbConnection, ByVal db_cmd As OleDbCommand)
         Dim sql As String
 

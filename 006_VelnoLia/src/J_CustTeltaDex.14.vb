@@ -51,7 +51,7 @@ Partial Public Class J_CustTeltaDex
     ''' Books grid row i (passed as text and converted with CInt) under new_num, then finds the
     ''' SALBUN record named by the row's STACKER cell and writes back its issuer and memo.
     ''' </summary>
-    Private Sub 지점전표저장(ByVal i As String,
+    Private Sub 경비전표저장(ByVal i As String,
                     ByVal new_num As Integer,
                     ByVal db As OleDb.OleDbConnection,
                     ByVal cmddb As OleDb.OleDbCommand)

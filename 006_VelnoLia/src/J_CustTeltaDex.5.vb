@@ -362,7 +362,7 @@ Partial Public Class J_CustTeltaDex
             zb_CmdYN = False
             bt더미.Focus()
 
-            tb거래처_KeyUp(sender, e)
+            bt거래처_Click(sender, e)
         End If
     End Sub
 End Class

@@ -355,7 +355,7 @@ Partial Public Class J_CustTeltaDex
 
     Private Sub 매출일괄버튼_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         xStartTime = Now
-        bt매출일괄(sender, e)
+        aajg(sender, e)
     End Sub
     Private Sub ToolStripMenuItem9_Click(sender As System.Object, e As System.EventArgs)
         tb검색.Text = ""
@@ -371,9 +371,9 @@ Partial Public Class J_CustTeltaDex
     End Sub
 
     Private Sub ToolStripMenuItem6_Click(sender As System.Object, e As System.EventArgs)
-        ' Pastes the clipboard as the customer text before running 거래처메모.
+        ' Pastes the clipboard as the customer text before running 거래처메모버튼_Click.
         tb거래처.Text = Clipboard.GetText()
-        거래처메모(sender, e)
+        거래처메모버튼_Click(sender, e)
     End Sub
 
     Private Sub ToolStripMenuItem15_Click(sender As System.Object, e As System.EventArgs)

@@ -33,7 +33,11 @@ Partial Public Class J_CustTeltaDex1906
     Private Sub Get기본회사정보()
     End Sub
 
+    ''' <summary>
+    ''' Scrolls the grid so the cell just selected is in view.
+    ''' </summary>
     Private Sub 셀선택표시()
+        fp.ShowActiveCell(FarPoint.Win.Spread.VerticalPosition.Center, FarPoint.Win.Spread.HorizontalPosition.Center)
     End Sub
 
     Private Sub aa적용취소_거래처명수정(ByVal row As Integer, ByVal chk입금 As Boolean, ByVal chk출금 As Boolean)

@@ -14,9 +14,12 @@ Partial Public Class J_LandefenCard1906
     ''' <summary>
     ''' True when the signed-in user lacks the right (the caller then stops); the right is read
     ''' from the user's permission text through config.ChkPass, so nothing is granted without it.
+    ''' A menu code outside the program's menu list counts as no right (ChkPass would end the
+    ''' program on it).
     ''' </summary>
     Private Function 권한체크(ByVal 항목 As 권한SUB) As Boolean
-        If config.ChkPass(HiddenRuntime.eaFkVdCf4("J_LandefenCard1906.권한메뉴"), CInt(항목), "") Then Return False
+        Dim s메뉴 As String = HiddenRuntime.eaFkVdCf4("J_LandefenCard1906.권한메뉴")
+        If config.F메뉴to인덱스(s메뉴) >= 0 AndAlso config.ChkPass(s메뉴, CInt(항목), "") Then Return False
         MsgBox("관리자승인이 필요합니다.")
         Return True
     End Function

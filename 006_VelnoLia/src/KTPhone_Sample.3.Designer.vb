@@ -31,6 +31,8 @@ Partial Class KTPhone_Sample
     Public WithEvents txtVoiceMsgSend_CalleePhone2 As System.Windows.Forms.TextBox
     Public WithEvents txtVoiceMsgSend_CalleePhone1 As System.Windows.Forms.TextBox
     Public WithEvents cmd_KTPhone_VoiceMsg_Send_Poll As System.Windows.Forms.Button
+    ' The voice-message send handlers run only while this (KTPhone 6.1 or later) option is checked.
+    Public WithEvents optSendVersion_61Later As System.Windows.Forms.RadioButton
     Public WithEvents cmd_KTPhone_VoiceMsg_Send_Record As System.Windows.Forms.Button
     Public WithEvents cmd_KTPhone_VoiceMsg_Send_TTS As System.Windows.Forms.Button
     Public WithEvents txtVoiceMsgSend_ReserveTime As System.Windows.Forms.TextBox

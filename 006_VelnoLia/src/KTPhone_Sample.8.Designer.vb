@@ -187,6 +187,7 @@ Partial Class KTPhone_Sample
         Me.txtLoginStateText = New System.Windows.Forms.TextBox()
         Me.chkLoginStateNotiShowOpt = New System.Windows.Forms.CheckBox()
         Me.chkOPHeartBeatShowOpt = New System.Windows.Forms.CheckBox()
+        Me.optSendVersion_61Later = New System.Windows.Forms.RadioButton()
         Me.SuspendLayout()
         '
         'cmd_KTPhone_CallConf_CallForward_NoAnswer
@@ -1591,9 +1592,19 @@ Partial Class KTPhone_Sample
         Me.chkOPHeartBeatShowOpt.TabIndex = 183
         Me.chkOPHeartBeatShowOpt.Text = "OPHeartBeatShowOpt"
         '
+        'optSendVersion_61Later
+        '
+        Me.optSendVersion_61Later.Checked = True
+        Me.optSendVersion_61Later.Location = New System.Drawing.Point(150, 807)
+        Me.optSendVersion_61Later.Name = "optSendVersion_61Later"
+        Me.optSendVersion_61Later.Size = New System.Drawing.Size(160, 21)
+        Me.optSendVersion_61Later.TabIndex = 184
+        Me.optSendVersion_61Later.Text = "optSendVersion_61Later"
+        '
         'KTPhone_Sample
         '
         Me.ClientSize = New System.Drawing.Size(992, 844)
+        Me.Controls.Add(Me.optSendVersion_61Later)
         Me.Controls.Add(Me.cmd_KTPhone_CallConf_CallForward_NoAnswer)
         Me.Controls.Add(Me.cmd_KTPhone_CallConf_SMSForward_MissCall)
         Me.Controls.Add(Me.cmbCallConfSMSForwardMissCall_UseOpt)

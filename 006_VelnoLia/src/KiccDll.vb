@@ -168,4 +168,17 @@ Module KiccDLL
 
 
 
+    ' The terminal-model setting: the same section and key modNetwork_Inc.OpenDrawer reads, where
+    ' 2 is KICC and 3 is 토스 as in the Cases above.
+    Private Const 설정_카드단말기 As String = "단말기"
+    Private Const 설정_카드단말기_명령어 As String = "사용왁단말기종류"
+
+    ' Permission 210 of 카드단말기Dll다운로드 is a hidden guard, asked of the runtime like the other
+    ' permission checks (HiddenStrings.Names).
+    Private NotInheritable Class 권한
+        Public Shared Function 자격확인(ByVal n As Integer) As Boolean
+            Return Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(n)
+        End Function
+    End Class
+
 End Module

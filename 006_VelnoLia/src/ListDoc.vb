@@ -129,6 +129,24 @@ Public Class ListDoc
     Private fntSAngjaX As Font
     Private bsh As SolidBrush
 
+    ''' <summary>
+    ''' pList is the list to print, p결재 the approval box grid and p공급자 the supplier block. The
+    ''' fonts follow the list's own font family: title 18 pt bold, text 10 pt.
+    ''' </summary>
+    Public Sub New(ByVal pList As FpSpread, ByVal p결재 As FpSpread, ByVal p공급자 As FpSpread)
+        MyBase.New()
+        spLIST = pList
+        spDEST = p결재
+        spCOMP = p공급자
+        Dim ff As FontFamily = spLIST.Font.FontFamily
+        fntTitle = New Font(ff, 18, FontStyle.Bold)
+        fntSAngja = New Font(ff, 10, FontStyle.Regular)
+        fntSubTitle = New Font(ff, 11, FontStyle.Regular)
+        fntClass = New Font(ff, 10, FontStyle.Regular)
+        fntSAngjaX = New Font(ff, 9, FontStyle.Regular)
+        bsh = New SolidBrush(Color.Black)
+    End Sub
+
 #End Region
 #Region "진단코드"
     ''' <summary>

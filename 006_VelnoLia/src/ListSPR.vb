@@ -46,6 +46,22 @@ Public Class ListSPR : Inherits PrintDocument
     Dim nColSum, nRowSum, nTopAdd, nLeftAdd, nBottomAdd As Integer '각각 ROW COL 합
     Dim imgStamp As Image
 
+    ''' <summary>
+    ''' pData holds one form's data per row; pTop and pBottom are the upper and lower copies of the
+    ''' form (their first sheets are filled per page). The fonts follow the upper form's font.
+    ''' </summary>
+    Public Sub New(ByVal pData As FarPoint.Win.Spread.SheetView, ByVal pTop As FarPoint.Win.Spread.FpSpread, ByVal pBottom As FarPoint.Win.Spread.FpSpread)
+        MyBase.New()
+        shtData = pData
+        sprTop = pTop
+        sprBottom = pBottom
+        shtTop = sprTop.Sheets(0)
+        shtBottom = sprBottom.Sheets(0)
+        fntNormal = New Font(sprTop.Font.FontFamily, 10, FontStyle.Regular)
+        fntTitle = New Font(sprTop.Font.FontFamily, 9, FontStyle.Regular)
+        brText = New SolidBrush(Color.Black)
+    End Sub
+
 
     ''' <summary>
     ''' Runs once before the first page, so changing the paper, fntNormal or shtTop's sizes after

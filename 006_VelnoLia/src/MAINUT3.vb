@@ -156,11 +156,11 @@ Module MAINUT3
                 If frm.dt_pub.Rows(0).Item(frm.f.pos("상태", True, True)) < BANGSU.미거래 Then
                     frm.Dispose()
                     Dim r1(2) As String
-                    ' The first three columns named by frm.f.Fld supply code, name and management
+                    ' The first three columns named in frm.f.spFIELD supply code, name and management
                     ' code.
-                    r1(0) = frm.dt_pub.Rows(0).Item(frm.f.Fld(0))
-                    r1(1) = frm.dt_pub.Rows(0).Item(frm.f.Fld(1))
-                    r1(2) = frm.dt_pub.Rows(0).Item(frm.f.Fld(2))
+                    r1(0) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(0, 0))
+                    r1(1) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(1, 0))
+                    r1(2) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(2, 0))
                     Return r1
                 End If
             End If
@@ -260,9 +260,9 @@ Module MAINUT3
         If bls공란여부 = False And frm.dt_pub.Rows.Count = 1 Then
             frm.Dispose()
             Dim r1(2) As String
-            r1(0) = frm.dt_pub.Rows(0).Item(frm.f.Fld(0))
-            r1(1) = frm.dt_pub.Rows(0).Item(frm.f.Fld(1))
-            r1(2) = frm.dt_pub.Rows(0).Item(frm.f.Fld(2))
+            r1(0) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(0, 0))
+            r1(1) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(1, 0))
+            r1(2) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(2, 0))
             Return r1
         End If
         frm.ShowDialog()
@@ -354,9 +354,9 @@ Module MAINUT3
         If bls공란여부 = False And frm.dt_pub.Rows.Count = 1 Then
             frm.Dispose()
             Dim r1(2) As String
-            r1(0) = frm.dt_pub.Rows(0).Item(frm.f.Fld(0))
-            r1(1) = frm.dt_pub.Rows(0).Item(frm.f.Fld(1))
-            r1(2) = frm.dt_pub.Rows(0).Item(frm.f.Fld(2))
+            r1(0) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(0, 0))
+            r1(1) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(1, 0))
+            r1(2) = frm.dt_pub.Rows(0).Item(frm.f.spFIELD(2, 0))
             Return r1
         End If
         frm.ShowDialog()

@@ -29,3 +29,13 @@ Partial Class Main
     Private Sub 중계서버()
     End Sub
 End Class
+
+Partial Class Main
+    ''' <summary>
+    ''' Stands for the admin store of the outside dzgo library, which this build does not have. The
+    ''' user's rights are loaded at login (config.xPassLevel), so Menu권한 applies them: open.
+    ''' </summary>
+    Private NotInheritable Class dbgo
+        Public Shared ReadOnly AdminOpen As Boolean = True
+    End Class
+End Class

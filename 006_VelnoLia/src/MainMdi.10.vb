@@ -746,7 +746,7 @@ ctm바탕색변경1.Click, ctm바탕색변경2.Click, ctm바탕색변경3.Click
         End If
 
 
-        afwp()
+        F로고_이미지변경()
 
         ' The calendar, when one exists, takes bt날씨's colour as its cell background and is redrawn
         ' for today.

@@ -28,7 +28,7 @@ Partial Public Class MainMdi
     ''' </summary>
     Private aful As String '미세먼지 종합문구
 
-    Private Sub 공지사항표시()
+    Private Sub F공지사항표시()
         ' When this check returns True, the notice links are left as they are.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(14364) Then
             Return
@@ -75,7 +75,7 @@ Partial Public Class MainMdi
         LinkLabel4.LinkVisited = False
     End Sub
 
-    Private Sub 오늘의기념일표시()
+    Private Sub F일정화면표시()
         ' When this check returns True, the memorial day, lunar date and schedule list are all
         ' left unchanged.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(14368) Then
@@ -175,7 +175,7 @@ Partial Public Class MainMdi
 
     End Sub
 
-    Private Sub 환율표시()
+    Private Sub F환율화면표시()
         ' Unlike the other panels, the exchange-rate grid is filled only when this check returns
         ' True.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(14372) Then
@@ -243,7 +243,7 @@ Partial Public Class MainMdi
         End If
     End Sub
 
-    Private Sub 네이버포스트_표시()
+    Private Sub F날씨화면표시2()
         ' The weather and fine-dust display is updated only when this check returns True.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(14376) Then
             '날씨

@@ -12,7 +12,7 @@ Partial Public Class MainMdi
     ''' key. With nY starting at 2, the today label sits at y=4, today's buttons at y=14, the
     ''' tomorrow label at y=87 and tomorrow's buttons at y=97.
     ''' </summary>
-    Private Sub F오늘내일날씨표시()
+    Private Sub 주간예보로드()
         Dim n높이, i, n최고위치, n최저위치 As Integer
         Dim is휴일 As Boolean
         Dim lbl내일, lbl오늘 As Label
@@ -186,9 +186,9 @@ Partial Public Class MainMdi
         End If
     End Sub
     Private Sub cb지역_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb지역.SelectedIndexChanged
-        ' While e날씨콤보리셋 is False, selection changes are ignored, so index지역 and the weather
+        ' While afud is False (F지역초기화 is filling the list), selection changes are ignored, so index지역 and the weather
         ' display update only once the flag is True.
-        If e날씨콤보리셋 = False Then Exit Sub
+        If afud = False Then Exit Sub
         index지역 = cb지역.SelectedIndex
         Me.read현재날씨(True)
     End Sub

@@ -438,12 +438,12 @@ Partial Public Class MainMdi
 
             ' Click and the mouse handlers are attached once here; later layout passes only
             ' reposition buttons.
-            AddHandler p즐겨찾기메뉴버튼(i).Click, AddressOf Me_즐겨찾기클릭이벤트
+            AddHandler p즐겨찾기메뉴버튼(i).Click, AddressOf afxs
 
             '--[마우스 이벤트 구독 추가]
             AddHandler p즐겨찾기메뉴버튼(i).MouseDown, AddressOf Me_즐겨찾기_mousedown_fontup
-            AddHandler p즐겨찾기메뉴버튼(i).MouseMove, AddressOf Me_즐겨찾기_mousemove_fontup
-            AddHandler p즐겨찾기메뉴버튼(i).MouseUp, AddressOf Me_즐겨찾기_mouseup_fontup
+            AddHandler p즐겨찾기메뉴버튼(i).MouseMove, AddressOf afxu
+            AddHandler p즐겨찾기메뉴버튼(i).MouseUp, AddressOf afxv
 
         Next
 

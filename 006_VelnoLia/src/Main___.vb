@@ -1,4 +1,3 @@
-Imports dbgo = dzgo.db
 Imports dzgo
 Imports blowfish
 Imports dznet

@@ -15,20 +15,20 @@ Partial Module util
         Dim C_Union As String
         Dim Y As Integer
 
-        With config
+        ' (config is a module: its members are named in full)
 
             AL전표들 = New System.Collections.ArrayList
             ' step증분 lets callers sample every Nth year. With a step of 2, the years 2020 to 2024
             ' visit 2020, 2022 and 2024 only.
             For Y = stYEAR To enYEAR Step step증분
                 c전표 = "전표" & cYY(Y)
-                If Array.IndexOf(.x전체테이블, (c전표)) > -1 Then '전표YY테이블이 있는 경우만
+                If Array.IndexOf(config.x전체테이블, (c전표)) > -1 Then '전표YY테이블이 있는 경우만
                     AL전표들.Add(c전표)
                 End If
             Next
             C_Union = ""
 
-        End With
+        
         ' Each table name replaces the 전표YY placeholder in its own copy of pSQL. The separator
         ' goes only between pieces, so a single table yields pSQL alone. For example, two found
         ' tables give "query1 UNION ALL" + newline + "query2".
@@ -247,7 +247,7 @@ Partial Module util
         Dim strMail As String
         Dim i As Integer
         Dim b빈놈사이에이호가있으면무조건틀림 As Boolean
-        With config
+        ' (config is a module: its members are named in full)
 
             If is정확한입력 = False AndAlso strIn.Trim.Length = 0 Then Return False
             If STRT(strIn, " ", "") <> strIn Then Return False
@@ -267,7 +267,7 @@ Partial Module util
 
             Return b빈놈사이에이호가있으면무조건틀림
 
-        End With
+        
 
     End Function
 
@@ -488,11 +488,11 @@ Partial Module util
 
         '표시지정자 문자식, 천단위 구분기호(,)를 정수부분 사이에 표시할 때 사용한다.
         PIC = STRT(PIC, ",", "")
-        With config
+        ' (config is a module: its members are named in full)
             nPOS = drAT(".", PIC, False)
-            If .cfgTRA_ZERO <= 0 Then GoTo 크기맞게
+            If config.cfgTRA_ZERO <= 0 Then GoTo 크기맞게
 
-        End With
+        
 
 
         If nPOS = 0 Then ' 0 이면 소수제거
@@ -577,7 +577,7 @@ Dash기준:
     Public Sub fpSpread폰트(ByVal fp As FarPoint.Win.Spread.FpSpread,  _
                        ByVal fps As FarPoint.Win.Spread.SheetView, _
                        ByVal c환경폰트 As String, Optional ByVal WORK As String = "읽기")
-        With config
+        ' (config is a module: its members are named in full)
             Dim C열폭 As String
             Dim C행높이 As String
             Dim C행높이2 As String
@@ -610,7 +610,7 @@ Dash기준:
                     c디폴트 = ASPACE(drSTR(fps.RowHeader.Columns(0).Width, 3) _
                                      & drSTR(fps.ColumnHeader.Rows(0).Height, 3) _
                                      & drSTR(fps.Rows(0).Height, 3) _
-                                     & TRANS(fp.Font.SizeInPoints) _
+                                     & TRANS(fp.Font.SizeInPoints, "##.##") _
                                      & drSTR(fp.Font.Style, 1), 20) & fp.Font.Name
 
                     cfg(c환경폰트, c디폴트)
@@ -658,7 +658,7 @@ Dash기준:
 
             End Select
 
-        End With
+        
 
 
     End Sub

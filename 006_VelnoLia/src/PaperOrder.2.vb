@@ -19,7 +19,7 @@ Partial Public Class PaperOrder : Inherits System.Windows.Forms.Form
     ''' reads this string back splits it by position, so adding, removing or reordering a field
     ''' shifts every later field.
     ''' </summary>
-    Private Sub PaperOrder_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub PaperOrder_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim s As String = ""
 
         s &= Me.FpS.Cells(2, 2).Text & vbTab ' 봉투번호

@@ -121,7 +121,7 @@ Partial Public Class PaperOrder
         End Select
     End Sub
 
-    Private Sub PaperOrder_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub PaperOrder_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
 
         Select Case e.KeyCode
             Case Keys.Escape

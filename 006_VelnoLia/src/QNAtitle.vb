@@ -19,6 +19,18 @@ Public Class QNAtitle
     ''' </summary>
     Dim c검색어, c화면설정, c화면환경, c화면내용 As String
 
+    Public Sub New()
+        Me.New("")
+    End Sub
+
+    ''' <summary>
+    ''' p검색어 is searched for as soon as the list is loaded; empty shows the whole list.
+    ''' </summary>
+    Public Sub New(ByVal p검색어 As String)
+        InitializeComponent()
+        c검색어 = p검색어 & ""
+    End Sub
+
     ''' <summary>
     ''' Maps field names such as "Key" or "제목" to fpS column indexes through pos, so the cell code
     ''' does not depend on column order.

@@ -4,6 +4,19 @@ Module RawPrinter
 
     Dim sw As System.IO.StreamWriter
 
+    ' The spool file (the one Print_End deletes) and the port it is copied to, the printer port of
+    ' the settings as clsMiniPrinter.PrtClose uses it.
+    Private ReadOnly Property RAW_DIR As String
+        Get
+            Return XDIR & "\PRINTER\rawprint.txt"
+        End Get
+    End Property
+    Private ReadOnly Property RAW_PORT As String
+        Get
+            Return SetInfo.PrtPort
+        End Get
+    End Property
+
     Sub Print_Start()
         Try
             ' Opens RAW_DIR for appending, using code page 949 encoding; any failure is swallowed.

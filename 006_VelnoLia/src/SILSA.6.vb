@@ -341,12 +341,12 @@ Partial Public Class SILSA
         fp.Enabled = True
     End Sub
 
-    Private Sub PDA메뉴표시()
+    Private Sub aluu()
         Dim pt As New Point(0, 0)
         cmPDA.Show(bt불러오기, pt)
     End Sub
 
-    Private Sub 핸디터미널메뉴표시()
+    Private Sub aluv()
         Dim pt As New Point(0, 0)
         cm핸디터미널.Show(bt불러오기, pt)
     End Sub

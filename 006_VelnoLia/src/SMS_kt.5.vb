@@ -60,7 +60,7 @@ Partial Public Class SMS_kt
 
         If ret <> 0 Then
             AddUserMsg("게이트웨이 연결 실패 : return=" & ret & " " & F로그인에러반환(ret, 0))
-            Call Display_LoginState(False)
+            Call Display_LoginState(ret, 0)
             Call CIDOnOff(False)
             TabControl1.Enabled = False
             Me.Text = "온라인 SMS  ----- has not start..."

@@ -39,10 +39,11 @@ Partial Public Class SMS_kt
         Dim xf As Form : Dim e_tabKey As String
         e_tabKey = "토탈-" & ILUTIL.aComKind원본(2) & "수주"
         ' An already open TIOSHEET under the same tab key is reused as is, so alyi is passed only
-        ' when a new sheet is created.
+        ' when a new sheet is created. The kind is 3, the one of aComKind원본(2) (as in
+        ' SMS_kt_New's ctm매출입력).
         xf = menuGO.F폼존재("TIOSHEET", e_tabKey)
         If xf Is Nothing Then
-            xf = New TIOSHEET(util.eDSiksaMode.Iopan, Me.alyi)
+            xf = New TIOSHEET(3, Me.alyi)
         End If
         ' When the setting is 0 the sheet becomes an MDI child of the main form; otherwise it
         ' opens as a separate window.

@@ -381,7 +381,7 @@ Partial Public Class SMS_kt
         If Not is로드완료 Then Exit Sub
         ' Re-runs the message box's Leave handling so the text is rechecked under the new setting,
         ' but only after loading has finished.
-        tb전달내용_Leave(sender, e)
+        전달내용_TextChanged(sender, e)
     End Sub
 
     Private Sub bt다시쓰기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt다시쓰기.Click

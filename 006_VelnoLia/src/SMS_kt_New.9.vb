@@ -402,7 +402,7 @@ Handles ck80자초과복수전송.CheckedChanged
             Return
         End If
 
-        amhm(sender, e)
+        tb전달내용_TextChanged(sender, e)
     End Sub
 
     Private Sub bt다시쓰기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -15,7 +15,7 @@ Partial Public Class SetupASP
     ''' Supports a setup form step: it tests a database login, reads and writes install settings,
     ''' checks and widens table columns, builds a machine identifier and places desktop shortcuts.
     ''' F서버테스트, BeTable and Table알트DB all open connections from ConnStr, and the login test calls
-    ''' config_MDB경로확인 before building its connection. cfg creates one shared ini object from the
+    ''' DB연결 before building its connection. cfg creates one shared ini object from the
     ''' install-folder text box and reuses it. CPU tries MacAddress2008 first and falls back to
     ''' IPAddress when that throws. While allz has locked the inputs, tmBar copies n프로그래스값
     ''' into pbarSUB.
@@ -50,7 +50,7 @@ Partial Public Class SetupASP
         ' every return after this point restores it.
         Me.Cursor = Cursors.WaitCursor
         '
-        Call config_MDB경로확인()
+        Call DB연결()
         '
         objConn = New OleDbConnection(ConnStr)
         '

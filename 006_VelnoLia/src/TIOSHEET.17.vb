@@ -32,26 +32,26 @@ Partial Public Class TIOSHEET
         ' spliced into the text, so the condition is wrapped in parentheses in the WHERE clause.
         Select Case InWorkKind
             Case 3
-                부가세타입 = Keys.부가세.과세매출
+                부가세타입 = Keys부가세.과세매출
             Case 4
-                부가세타입 = Keys.부가세.면세매출
+                부가세타입 = Keys부가세.면세매출
             Case 15
-                부가세타입 = Keys.부가세.과세매입
+                부가세타입 = Keys부가세.과세매입
             Case 16
-                부가세타입 = Keys.부가세.면세매입
+                부가세타입 = Keys부가세.면세매입
             Case 20
-                부가세타입 = Keys.부가세.부분면세예정로스
+                부가세타입 = Keys부가세.부분면세예정로스
             Case 22
-                부가세타입 = Keys.부가세.미체크매출
+                부가세타입 = Keys부가세.미체크매출
             Case 23
-                부가세타입 = Keys.부가세.과세승인매출
+                부가세타입 = Keys부가세.과세승인매출
             Case 7
-                부가세타입 = Keys.부가세.과세매출 & "' OR 부가세타입 <>'" & InWorkKind & "'"
+                부가세타입 = Keys부가세.과세매출 & "' OR 부가세타입 <>'" & InWorkKind & "'"
             Case 8
-                부가세타입 = Keys.부가세.과세매출 & "' OR 부가세타입 <>'" & Keys.부가세.과세승인매출
+                부가세타입 = Keys부가세.과세매출 & "' OR 부가세타입 <>'" & Keys부가세.과세승인매출
             Case Else
                 '이건 매입-정상적으로 온게 아님 
-                부가세타입 = Keys.부가세.과세매입 & "' OR 부가세타입 <>'" & InWorkKind & "'"
+                부가세타입 = Keys부가세.과세매입 & "' OR 부가세타입 <>'" & InWorkKind & "'"
         End Select
         ' The default of -1 appends nothing. For example, InWorkKind 4 with n과세구분 1 yields the
         ' 면세매출 key followed by the 매출매입구분 0 to 3 range. Because AND binds tighter than OR in SQL,

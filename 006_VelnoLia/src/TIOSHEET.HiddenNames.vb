@@ -143,4 +143,16 @@ Partial Class TIOSHEET
         Public Shared ReadOnly ITEM품명 As String = HiddenRuntime.eaFkVdCf4("PV.ITEM품명")
     End Class
     Private ReadOnly configFile As String = HiddenRuntime.eaFkVdCf4("configFile")
+    ''' <summary>
+    ''' 부가세타입 keys of the slip kinds (Keys.부가세 in the sources; that name would hide WinForms Keys here).
+    ''' </summary>
+    Private NotInheritable Class Keys부가세
+        Public Shared ReadOnly 과세매입 As String = HiddenRuntime.eaFkVdCf4("Keys.부가세.과세매입")
+        Public Shared ReadOnly 과세매출 As String = HiddenRuntime.eaFkVdCf4("Keys.부가세.과세매출")
+        Public Shared ReadOnly 과세승인매출 As String = HiddenRuntime.eaFkVdCf4("Keys.부가세.과세승인매출")
+        Public Shared ReadOnly 면세매입 As String = HiddenRuntime.eaFkVdCf4("Keys.부가세.면세매입")
+        Public Shared ReadOnly 면세매출 As String = HiddenRuntime.eaFkVdCf4("Keys.부가세.면세매출")
+        Public Shared ReadOnly 미체크매출 As String = HiddenRuntime.eaFkVdCf4("Keys.부가세.미체크매출")
+        Public Shared ReadOnly 부분면세예정로스 As String = HiddenRuntime.eaFkVdCf4("Keys.부가세.부분면세예정로스")
+    End Class
 End Class

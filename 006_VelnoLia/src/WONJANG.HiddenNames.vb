@@ -85,4 +85,14 @@ Partial Class WONJANG
     Private ReadOnly dd매입 As String = HiddenRuntime.eaFkVdCf4("dd매입")
     Private ReadOnly dd전표 As String = HiddenRuntime.eaFkVdCf4("dd전표")
     Private ReadOnly dd양식관리 As String = HiddenRuntime.eaFkVdCf4("dd양식관리")
+    ''' <summary>
+    ''' The QQTIN bounds asgh filters ascw by. No part declares them and their values are hidden,
+    ''' so they come from the one runtime by name (this class shadows the shared FIELD keys).
+    ''' </summary>
+    Private NotInheritable Class field
+        Public NotInheritable Class QQTIN
+            Public Shared ReadOnly QQTIN_ST As String = HiddenRuntime.eaFkVdCf4("QQTIN_ST")
+            Public Shared ReadOnly QQTIN_EN As String = HiddenRuntime.eaFkVdCf4("QQTIN_EN")
+        End Class
+    End Class
 End Class

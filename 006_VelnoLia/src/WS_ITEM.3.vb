@@ -286,15 +286,15 @@ Partial Public Class WS_ITEM
 
    Public Sub F조회환경()
       asoh = cfgRead("WS_ITEM.검색조건")
-      ctm공란보기.Checked = BooIF(SUBS(asoh, 1, 1) = "1", True)
-      ctm중간문자검색.Checked = BooIF(SUBS(asoh, 2, 1) = "1", True)
+      ctm공란보기.Checked = BooIF(SUBS(asoh, 1, 1) = "1", True, False)
+      ctm중간문자검색.Checked = BooIF(SUBS(asoh, 2, 1) = "1", True, False)
       ' The hidden-items option is restored only if the user's right left that menu enabled.
-      ctm제외품목보기.Checked = BooIF(SUBS(asoh, 3, 1) = "1", True) AndAlso ctm제외품목보기.Enabled
-      ctm특수코드보기.Checked = BooIF(SUBS(asoh, 4, 1) = "1", True) '특수코드보기
+      ctm제외품목보기.Checked = BooIF(SUBS(asoh, 3, 1) = "1", True, False) AndAlso ctm제외품목보기.Enabled
+      ctm특수코드보기.Checked = BooIF(SUBS(asoh, 4, 1) = "1", True, False) '특수코드보기
       If SUBS(asoh, 5, 1) = "1" Then
          ctm다중선택모드.Checked = True : is멀티체크 = True
       End If
-      ck정렬연동.Checked = BooIF(SUBS(asoh, 6, 1) = "1", True) '정렬연동
+      ck정렬연동.Checked = BooIF(SUBS(asoh, 6, 1) = "1", True, False) '정렬연동
 
       ' A fixed-link setting above zero turns sort linking off and locks it, whatever was saved.
       If cfg숫자("24.1023", "연동고정") > 0 Then

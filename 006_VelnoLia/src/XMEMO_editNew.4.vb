@@ -156,7 +156,7 @@ Partial Public Class XMEMO_editNew
     Private Sub auft(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tb발신문자.KeyDown
         If e.KeyCode <> Keys.Enter Then Return
         If e.Shift = True Then Return
-        auhd(sender, e)
+        bt전송_Click(sender, e)
     End Sub
 
 
@@ -455,10 +455,10 @@ Partial Public Class XMEMO_editNew
     End Sub
 
     ''' <summary>
-    ''' Menu save takes the same path as the save button handler, auhh.
+    ''' Menu save takes the same path as the save button handler, bt본문저장_Click.
     ''' </summary>
     Private Sub augo(ByVal sender As Object, ByVal e As EventArgs) Handles 저장ToolStripMenuItem.Click
-        auhh(sender, e)
+        bt본문저장_Click(sender, e)
     End Sub
 
     Private Sub augp(ByVal sender As Object, ByVal e As EventArgs) Handles ctm스크롤바.CheckedChanged

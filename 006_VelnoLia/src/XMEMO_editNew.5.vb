@@ -378,7 +378,7 @@ Partial Public Class XMEMO_editNew
 
 
         ' The path is passed as the thread's start argument.
-        Dim 소켓스레드 As New Thread(AddressOf aujq)
+        Dim 소켓스레드 As New Thread(AddressOf AttachFileSend2)
         소켓스레드.Start(FilenameX)
 
     End Sub

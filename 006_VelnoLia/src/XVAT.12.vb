@@ -252,19 +252,20 @@ Partial Public Class XVAT
                     MsgBox("인쇄대상 전표가 현재행에 정위치하지 않음 " & ii + 1, MsgBoxStyle.Critical, "대상전표 찾기 실패")
                     Exit Sub
                 End If
-                avkp(avjt, avju, ii)
+                DisplayRow(avjt, avju, ii)
             End If
         Next
 
         ' Page counter is reset before each print run.
         config.Page = 0
-        ' WORK 1 with empty sqlPOS leaves the third and fourth optional arguments at default. WORK
-        ' 1 with sqlPOS passes True as the fourth. Any other WORK passes True as the third.
+        ' WORK 1 prints as sales (is매입 False); with empty sqlPOS it leaves the fourth optional
+        ' argument at default, with sqlPOS it passes True as the fourth. Any other WORK prints as
+        ' purchase (is매입 True).
         If WORK = 1 Then
             If sqlPOS = "" Then
-                P계산서인쇄(fpS, f, , , True, True, True)
+                P계산서인쇄(fpS, f, False, , True, True, True)
             Else
-                P계산서인쇄(fpS, f, , True, True, True, True)
+                P계산서인쇄(fpS, f, False, True, True, True, True)
             End If
         Else
             P계산서인쇄(fpS, f, True, , True, True, True)

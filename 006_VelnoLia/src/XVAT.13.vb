@@ -42,7 +42,7 @@ Partial Public Class XVAT
 
         Dim cn As New OleDbConnection(ConnStr)
         '#1 연결 열기 
-        OP(cn, True, False)
+        DBConn(cn, True, False)
 
         Dim R, cnt As Integer
         For R = 0 To fpS.RowCount - 1

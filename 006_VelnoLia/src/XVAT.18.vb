@@ -48,7 +48,7 @@ Partial Public Class XVAT
         connECSERVER = New OleDb.OleDbConnection(config.ConnStr)
         ' The connection is built here but opened only after the confirmation, so every early exit
         ' leaves it unopened.
-        Call conn(connECSERVER, True, False)
+        Call DBConn(connECSERVER, True, False)
 
         Dim svKey As String
         Dim svNum As String
@@ -174,7 +174,7 @@ Partial Public Class XVAT
         Dim bTran As Boolean = False
 
         connECSERVER = New OleDb.OleDbConnection(config.ConnStr)
-        Call conn(connECSERVER, True, False)
+        Call DBConn(connECSERVER, True, False)
 
         Dim svKey As String
         Dim svNum As String

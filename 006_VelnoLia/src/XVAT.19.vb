@@ -30,7 +30,7 @@ Partial Public Class XVAT
                 Dim bSIGN_OKAY As Boolean = False
 
                 Dim cbConn1 As New OleDb.OleDbConnection(config.ConnStr)
-                DB연결(cbConn1, True, False)
+                DBConn(cbConn1, True, False)
 
                 ' The first pass only validates and counts. Every failure exits before any
                 ' print form is created, so a rejected export leaves no partial workbook

@@ -78,7 +78,7 @@ Inherits System.Windows.Forms.Form
         For i = 0 To fpS.RowCount - 1
             If fpS.Cells(i, 0).Value = True Then
                 ab = drVAL(fpS.Cells(i, f.pos("계산서키", True, True)).Text, True) : avju = avjt.DefaultView.Find(ab)
-                If avju > -1 Then A범용데이타입력(avjt, avju, i)
+                If avju > -1 Then DisplayRow(avjt, avju, i)
             End If
         Next
     End Sub
@@ -251,7 +251,7 @@ Inherits System.Windows.Forms.Form
         ' resized.
         fpS.RowCount = 0 : fpS.RowCount = db.Rows.Count
         For ad = 0 To db.Rows.Count - 1
-            A범용데이타입력(db, ad, ad)
+            DisplayRow(db, ad, ad)
         Next
         Dim ah As Decimal
         Dim ai As Decimal

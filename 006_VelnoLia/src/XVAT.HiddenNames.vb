@@ -31,4 +31,8 @@ Partial Class XVAT
     Private NotInheritable Class nt
         Public Shared ReadOnly 작업지시 As String = HiddenRuntime.eaFkVdCf4("nt.작업지시")
     End Class
+    Private ReadOnly RUN_MODE As String = HiddenRuntime.eaFkVdCf4("RUN_MODE")
+    Private ReadOnly NN As String = HiddenRuntime.eaFkVdCf4("NN")
+    Private ReadOnly PB235 As String = HiddenRuntime.eaFkVdCf4("PB235")
+    Private ReadOnly avit As String = HiddenRuntime.eaFkVdCf4("avit")
 End Class

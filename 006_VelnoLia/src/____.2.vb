@@ -172,8 +172,8 @@ Partial Public Class Desk전자충전관리
         Catch ex As Exception
             ' Reports any failure, including a missing row, together with the SQL text. Update is
             ' the final step, so the row is not written on failure.
-            F에러리포트("시트 계좌조회 TB예약수신에 변경 명령" & enter & _
-                        wp & enter & _
+            F에러리포트("시트 계좌조회 TB예약수신에 변경 명령" & vbCrLf & _
+                        wp & vbCrLf & _
                         "에러 : " & ex.Message, "입금선택", False)
         End Try
 

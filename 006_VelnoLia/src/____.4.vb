@@ -49,6 +49,18 @@ Public Class GuraeGet통장
     Dim ArrPicedit As ArrayList
 
     ''' <summary>
+    ''' pWORK is the calling screen's mode, pCoCode the partner's code, pMulti the multi-connection
+    ''' number (0 for the default connection).
+    ''' </summary>
+    Public Sub New(ByVal pWORK As String, ByVal pCoCode As Integer, ByVal pMulti As Integer)
+        InitializeComponent()
+        Me.pWORK = pWORK
+        CoCode = pCoCode
+        multi = pMulti
+    End Sub
+
+
+    ''' <summary>
     ''' Holds the branch, opening date, maturity date and interest rate, which are packed together
     ''' and saved as one encoded string in JUSO2.
     ''' </summary>

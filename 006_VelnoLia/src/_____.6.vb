@@ -341,9 +341,9 @@ Partial Public Class 입출고검수
                 Exit Sub
             End Try
 주문번호보이기:
-            ' When no source produced a line, the search is abandoned through 상품라인取消.
+            ' When no source produced a line, the search is abandoned through bt신규_Click.
             If lstItem.RowCount = 0 Then
-                상품라인取消(New Object, New System.EventArgs)
+                bt신규_Click(New Object, New System.EventArgs)
                 Exit Sub
             End If
             ' Adds one empty row after the loaded lines.

@@ -486,11 +486,11 @@ Partial Public Class 입출고검수
         ' Runs the check and then the save for each loaded order, in order, over one shared open
         ' connection.
         For i As Integer = 0 To sLoadCustomer.GetUpperBound(0)
-            검수점검(conn, i)
+            F전표상세보기_F주문보기(conn, i)
             ' Auto transfer requests or consignment orders take the consignment path; all other
             ' orders use the normal inspection path.
             If i거래전표자동입출고의뢰 Or is위탁여부 Then
-                위탁검수처리(conn, i)
+                F전표검수가감(conn, i)
             Else
                 F전표상세입력(conn, i)
             End If

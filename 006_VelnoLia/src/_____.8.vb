@@ -413,7 +413,7 @@ sprice,petcno,petno,payed,tqty,totprice,ioprice,sano,bigo1,iotax,bigo2,intline,f
 
         ' A search runs only when something has been entered.
         If tb바코드.Text.Length > 0 Then
-            P전표조회()
+            바코드인식()
         End If
 
     End Sub

@@ -6,4 +6,9 @@ Partial Class Desk통화관리창
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Private Shared ReadOnly dn_path As String = HiddenRuntime.eaFkVdCf4("dn_path")
+    ' The runtime's guard under the name ed3: most data handlers run only while xDESINT111 is True, and
+    ' the runtime's guards let the code behind them run.
+    Private NotInheritable Class ed3
+        Public Shared ReadOnly xDESINT111 As Boolean = True
+    End Class
 End Class

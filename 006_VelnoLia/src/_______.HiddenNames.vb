@@ -7,4 +7,13 @@ Partial Class frm최근거래가격표
             Return HiddenRuntime.TextOrGuard(n, 8244, False)
         End Function
     End Class
+    ''' <summary>
+    ''' SQL pieces of the recent-price queries (即Rp., 즉매. in the sources), hidden text.
+    ''' </summary>
+    Private NotInheritable Class 即Rp
+        Public Shared ReadOnly 거래처별최근입출력단가 As String = HiddenRuntime.eaFkVdCf4("即Rp.거래처별최근입출력단가")
+    End Class
+    Private NotInheritable Class 즉매
+        Public Shared ReadOnly 최근거래가격표 As String = HiddenRuntime.eaFkVdCf4("즉매.최근거래가격표")
+    End Class
 End Class

@@ -22,4 +22,15 @@ Public Class clsCalcGongGaVat
         End Get
     End Property
 
+    ''' <summary>
+    ''' Same split as clsDbDrCalcGongGaVat (pA * pB, VAT ratio, rounding, VAT mode).
+    ''' </summary>
+    Public Sub New(ByVal pA As Decimal, ByVal pB As Decimal, ByVal pVatRatio As Decimal, ByVal pRound As Boolean, ByVal pMode As clsSetInfo.eGuraeVat)
+        With New clsDbDrCalcGongGaVat(pA, pB, pVatRatio, pRound, pMode)
+            mGum = .Gum
+            mVat = .Vat
+            mGongGa = .GongGa
+        End With
+    End Sub
+
 End Class

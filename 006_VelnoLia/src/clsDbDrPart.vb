@@ -15,6 +15,14 @@ Public Class clsDbDrPart
             Return MyBase.Info
         End Get
     End Property
+    ''' <summary>
+    ''' The row the last Find landed on (same as Info).
+    ''' </summary>
+    ReadOnly Property Current() As DataRow
+        Get
+            Return MyBase.Info
+        End Get
+    End Property
     Overloads Function Find(ByVal Code As Integer) As Boolean
         If Find(kml(CStr(Code), eHowSearchPart.Code)) Then
             Return True

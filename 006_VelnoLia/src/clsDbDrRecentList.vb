@@ -206,7 +206,7 @@ Public Class clsDbDrRecentList
         Me.ToDate = Today
         ' The filter uses the integer values of the four enum members, so it follows any
         ' renumbering of clsSetInfo.eKindOfJunpoShort.
-        Me.strCondition_ItemKindShort = " and junpo.ItemKindShort in (" & Int(clsSetInfo.eKindOfJunpoShort.대입).ToString & "," & Int(clsSetInfo.eKindOfJunpoShort.수주1).ToString & "," & Int(clsSetInfo.eKindOfJunpoShort.청구4).ToString & "," & Int(clsSetInfo.eKindOfJunpoShort.거래5).ToString & ")"
+        Me.strCondition_ItemKindShort = " and junpo.ItemKindShort in (" & Int(clsSetInfo.eKindOfJunpoShort.대입).ToString & "," & Int(clsSetInfo.eKindOfJunpoShort.외출).ToString & "," & Int(clsSetInfo.eKindOfJunpoShort.支판).ToString & "," & Int(clsSetInfo.eKindOfJunpoShort.支외).ToString & ")"
 
         If SelectDataTable(MakeQuery_make2()) Then
 

@@ -7,6 +7,9 @@ Imports VelnoLia.clsSetInfo
 Public Class clsDbDrSqGeJong
     Inherits clsDb
 
+    ' The table name, as in clsDbDrSawon.
+    Private XXX As String
+
     Public Sub New()
         MyBase.new()
         XXX = "SQ_GeJong"

@@ -46,7 +46,7 @@ Public Class clsDbDrWait : Inherits clsDb
     Public Sub DeleteWait(ByVal Code As Integer, ByVal dDate As String)
         Dim sql As String
         sql = _
-                "Update DrWaits Set dDate = '" & util.get_dDateLong(CDate(dDate)) & _
+                "Update DrWaits Set dDate = '" & util.dDateLong(CDate(dDate)) & _
                "' Where id4cPC = " & Code.ToString() & _
                " AND Gu = 1 AND " & MakeSujuname()
         DeleteRow(sql)
@@ -272,7 +272,7 @@ Public Class clsDbDrWait : Inherits clsDb
                         Query = "Insert into DrWaits (dDATE,gu" & _
                             ",Code,dNO,Code1," & _
                             "macAddress,dDATE2,oCode4,Code2) values(" & "'" & _
-                        util.get_dDateLong(SetInfo.Today) & "'," & _
+                        util.dDateLong(SetInfo.Today) & "'," & _
                          CStr(제공일수) & "," & _
                         dNO.ToString() & "," & _
                         "@Code1,@DidBy," & SetInfo.SawonCode.ToString() & ")"
@@ -358,7 +358,7 @@ Public Class clsDbDrWait : Inherits clsDb
                         Query = "Insert into DrWaits (dDATE,gu" & _
                             ",Code,dNO,Code1," & _
                             "macAddress,dDATE2,oCode4,Code2) values(" & "'" & _
-                        util.get_dDateLong(SetInfo.Today) & "'," & _
+                        util.dDateLong(SetInfo.Today) & "'," & _
                          CStr(제공일수) & "," & _
                         dNO.ToString() & "," & _
                         "@Code1,@DidBy," & SetInfo.SawonCode.ToString() & ")"

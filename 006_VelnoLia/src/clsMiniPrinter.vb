@@ -270,6 +270,11 @@ Public Class clsMiniPrinter
         printWriter.WriteLine("-")
     End Sub
 
+    ' ex) .PrintLine()  - ends the line (blank row), as clsMiniPrtWin.PrintLine does.
+    Public Sub PrintLine()
+        printWriter.WriteLine()
+    End Sub
+
     Public Sub PrintLine(ByVal mStr As Object)
         printWriter.WriteLine(mStr)
     End Sub
@@ -310,6 +315,12 @@ Public Class clsMiniPrinter
             Case Else
                 Print(PrintAlign_Left(mStr, Maxwidth))
         End Select
+    End Sub
+
+    ' ex) .Print("총판매금액", 12)  - left-aligned in a field of Maxwidth bytes, no newline
+    ' (same as clsMiniPrtWin.Print(String, Integer)).
+    Public Sub Print(ByVal mStr As String, ByVal Maxwidth As Integer)
+        Print(PrintAlign_Left(mStr, Maxwidth))
     End Sub
 
     Private Function PrintAlign_Left(ByVal text As String, ByVal width As Integer) As String

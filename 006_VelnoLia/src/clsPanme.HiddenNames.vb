@@ -4,6 +4,8 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 Partial Class clsPanme
     ' The printer port name of the Windows driver mode.
     Private Shared ReadOnly mode_Window As String = HiddenRuntime.eaFkVdCf4("mode_Window")
+    ' The key of Total that fmDalteVelMain reads as the slip's base amount.
+    Public Shared ReadOnly FIELD_TotalJMAMT As String = HiddenRuntime.eaFkVdCf4("FIELD_TotalJMAMT")
     ' Field names of the slip table and of the customer's info.
     Private NotInheritable Class fn
         Public Shared ReadOnly AUTO_DAN As String = HiddenRuntime.eaFkVdCf4("fn.AUTO_DAN")

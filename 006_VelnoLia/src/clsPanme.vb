@@ -816,7 +816,7 @@ Public Class clsPanme
     ''' Default indexed property keyed by row. A numeric value such as "1200" sets that row's unit
     ''' price to 1200; any other text shows the price-key hint instead.
     ''' </summary>
-    Default Public WriteOnly Property ChangePrice(ByVal Rowkey As Integer) As String
+    Default Public WriteOnly Property Item(ByVal Rowkey As Integer) As String
         Set(ByVal Value As String)
             If IsNumeric(Value) Then
                 Me.PanmeTable.F단가변경(Rowkey) = CDec(Value)

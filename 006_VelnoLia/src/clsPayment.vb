@@ -94,6 +94,19 @@ Public Class clsPayment
     Private mBank As DataTable
     Private mCard As DataTable
 
+    ''' <summary>
+    ''' pDt is the payment grid table that InsertJunpoGrid adds to, p결제금액 the total to be paid;
+    ''' with no previous balance given, the total with balance is the same amount and nothing is
+    ''' paid yet, so all of it remains.
+    ''' </summary>
+    Public Sub New(ByVal pDt As DataTable, ByVal p결제금액 As Decimal)
+        mDt = pDt
+        mTotGum = p결제금액
+        mTotGumWithJunJan = p결제금액
+        mMoneyRemain = p결제금액
+        mMoneyMisu = p결제금액
+    End Sub
+
 
     '은행수금 및 이체에 사용된다.
     ReadOnly Property Dt() As DataTable

@@ -38,6 +38,31 @@ Public Class clsTaskBarObj
             Dim url As String = msgCaption
         End If
     End Sub
+
+    ''' <summary>
+    ''' Shows the notifier at the bottom right of the screen with pTitle and pText for pShowMs
+    ''' milliseconds. pCaption is kept for a text click; pForm is the form a click returns to.
+    ''' </summary>
+    Public Sub New(ByVal pCaption As String, ByVal pTitle As String, ByVal pText As String, ByVal pShowMs As Integer, ByVal pForm As System.Windows.Forms.Form)
+        msgCaption = pCaption
+        BaseForm = pForm
+        SendForm = pForm
+
+        taskbarNotifier1 = New ClsTaskBarNotifier
+        taskbarNotifier1.Text = pTitle
+        taskbarNotifier1.lbText.Text = pTitle & vbCrLf & pText
+        Dim wa As System.Drawing.Rectangle = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea
+        taskbarNotifier1.Location = New System.Drawing.Point(wa.Right - taskbarNotifier1.Width, wa.Bottom - taskbarNotifier1.Height)
+        taskbarNotifier1.Show()
+
+        Dim t As New System.Windows.Forms.Timer
+        t.Interval = Math.Max(1, pShowMs)
+        AddHandler t.Tick, Sub(s As Object, e As System.EventArgs)
+                               t.Stop() : t.Dispose()
+                               If Not taskbarNotifier1.IsDisposed Then taskbarNotifier1.Close()
+                           End Sub
+        t.Start()
+    End Sub
 #End Region
 
 End Class

@@ -63,6 +63,14 @@ Public Class fmAskPrtRecieptWin
     Dim guraeTable As DataTable
 
     ''' <summary>
+    ''' pDT is the slip (ILSelectDT) that is handed to clsGuraePrt for printing.
+    ''' </summary>
+    Public Sub New(ByVal pDT As DataTable)
+        InitializeComponent()
+        guraeTable = pDT
+    End Sub
+
+    ''' <summary>
     ''' Setting this marks that a row was supplied; Previewkey and PrintKey then pass it on to
     ''' clsGuraePrt before building printData.
     ''' </summary>

@@ -88,6 +88,14 @@ Public Class fmAskPrtVat
     ''' columns those methods index.
     ''' </summary>
     Private dt As DataTable
+
+    ''' <summary>
+    ''' pDT is the invoice to print (Rows(0) is read).
+    ''' </summary>
+    Public Sub New(ByVal pDT As DataTable)
+        InitializeComponent()
+        dt = pDT
+    End Sub
     ''' <summary>
     ''' Number of rows in dt; reading it needs dt to be set.
     ''' </summary>

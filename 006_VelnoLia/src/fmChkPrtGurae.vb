@@ -52,6 +52,14 @@ Public Class fmChkPrtGurae
     Private dtGurae As DataTable
 
     ''' <summary>
+    ''' pDT is the slip (ILSelectDT) that is handed to clsGuraePrt for printing.
+    ''' </summary>
+    Public Sub New(ByVal pDT As DataTable)
+        InitializeComponent()
+        dtGurae = pDT
+    End Sub
+
+    ''' <summary>
     ''' Enter and Esc click the buttons, so the keys run exactly the same code as the mouse.
     ''' </summary>
     Private Sub fmChkPrtGurae_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)

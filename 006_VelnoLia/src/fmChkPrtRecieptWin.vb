@@ -79,6 +79,14 @@ Public Class fmChkPrtRecieptWin
     Private WithEvents _PDoc As System.Drawing.Printing.PrintDocument
     Private mdtGurae As DataTable
 
+    ''' <summary>
+    ''' pDT is the slip (ILSelectDT) that is handed to clsGuraePrt for printing.
+    ''' </summary>
+    Public Sub New(ByVal pDT As DataTable)
+        InitializeComponent()
+        mdtGurae = pDT
+    End Sub
+
 
 #End Region
 #Region "subroutine"

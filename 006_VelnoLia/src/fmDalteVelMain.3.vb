@@ -2,7 +2,6 @@ Partial Public Class fmDalteVelMain
     Inherits ucMain
 
     'subtotal 처리
-    Dim Ok As clsPanme
 #Region "판매모듈관련"
     Dim MaxRowIdx As Integer '한화면에 들어오는 행갯수(최대)
 
@@ -242,11 +241,11 @@ Partial Public Class fmDalteVelMain
                     ' up. 수량증가 runs while the text is still in the box, because clearing happens
                     ' last.
                     If tbItem.Text.Length > SetInfo.AutoNum Then
-                        If Ok.AddItem(tbItem.Text, clsSetInfo.eHowSearchItem.FindCode2Like, SetInfo.EaHap, True) Then
+                        If xPanme.AddItem(tbItem.Text, clsSetInfo.eHowSearchItem.FindCode2Like, SetInfo.EaHap, True) Then
                             ' Modifiedrowkey is used as the grid row index of the line AddItem
                             ' added or changed; its EA cell is selected and that row is shown.
-                            dgvJunpo.Rows.Item(Ok.Modifiedrowkey).Cells("EA").Selected = True
-                            ShowSelectedRow(Ok.Modifiedrowkey, False)
+                            dgvJunpo.Rows.Item(xPanme.Modifiedrowkey).Cells("EA").Selected = True
+                            ShowSelectedRow(xPanme.Modifiedrowkey, False)
                             DisplaySelectedItemInfo()
                         ElseIf SetInfo.InsertItem Then
                             ' If the lookup fails and InsertItem is on, a quick registration
@@ -279,9 +278,9 @@ Partial Public Class fmDalteVelMain
             Case "자유등록"
                 ' Free registration passes FindFree and False as the last argument, where the
                 ' barcode path passes FindCode2Like and True.
-                If Ok.AddItem(tbItem.Text, clsSetInfo.eHowSearchItem.FindFree, SetInfo.EaHap, False) Then
-                    dgvJunpo.Rows.Item(Ok.Modifiedrowkey).Cells("EA").Selected = True
-                    ShowSelectedRow(Ok.Modifiedrowkey, False)
+                If xPanme.AddItem(tbItem.Text, clsSetInfo.eHowSearchItem.FindFree, SetInfo.EaHap, False) Then
+                    dgvJunpo.Rows.Item(xPanme.Modifiedrowkey).Cells("EA").Selected = True
+                    ShowSelectedRow(xPanme.Modifiedrowkey, False)
                     판매화면초기화(True)
                 Else '실패시 품목등록프로그램 실행
                     If SetInfo.InsertItem Then
@@ -293,9 +292,9 @@ Partial Public Class fmDalteVelMain
                             tbItem.Text = fmSub.ItemName
                             ' After the dialog, the item is added by the name the dialog returned
                             ' (FindName), and the 품명 cell of that row is selected.
-                            Ok.AddItem(tbItem.Text, clsSetInfo.eHowSearchItem.FindName, SetInfo.EaHap, True)
-                            dgvJunpo.Rows.Item(Ok.Modifiedrowkey).Cells("품명").Selected = True
-                            ShowSelectedRow(Ok.Modifiedrowkey, False)
+                            xPanme.AddItem(tbItem.Text, clsSetInfo.eHowSearchItem.FindName, SetInfo.EaHap, True)
+                            dgvJunpo.Rows.Item(xPanme.Modifiedrowkey).Cells("품명").Selected = True
+                            ShowSelectedRow(xPanme.Modifiedrowkey, False)
                             판매화면초기화(True)
                         Else
                             ErrorMessage = eMsg.품목찾기실패
@@ -314,18 +313,18 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Redraws the grid from Ok.GuraeInfo and fills the total labels from the keys of Ok.Total. It
+    ''' Redraws the grid from xPanme.GuraeInfo and fills the total labels from the keys of xPanme.Total. It
     ''' also clears the entry box and rewrites the status labels, so every command that changes the
     ''' sale calls it afterwards.
     ''' </summary>
     Private Sub DisplaySelectedItemInfo()
 
-        DisplayDataGridview(Ok.GuraeInfo)
-        ' With no rows, the top labels are first set to "0"; the values from Ok.Total are written
+        DisplayDataGridview(xPanme.GuraeInfo)
+        ' With no rows, the top labels are first set to "0"; the values from xPanme.Total are written
         ' over them just after.
         If Not (canTotal()) Then Call SetZeroTop()
 
-        Dim total As Collection = Ok.Total
+        Dim total As Collection = xPanme.Total
 
         Me.lb합계메인.Text = NumStr(total.Item("합계"))
         Me.lblSumEa.Text = NumStr(total.Item("수량합계"))
@@ -444,14 +443,14 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Delegates the search to Ok.SelectItem. The optional default is True, but the F3 key and the
+    ''' Delegates the search to xPanme.SelectItem. The optional default is True, but the F3 key and the
     ''' find buttons both pass False. On success the changed row is selected and the display
     ''' refreshed; xSerialBacodeText is set either way.
     ''' </summary>
     Private Sub 품목찾기(Optional ByVal StockText As Boolean = True)
-        If Ok.SelectItem(StockText) Then
-            dgvJunpo.Rows.Item(Ok.Modifiedrowkey).Cells("EA").Selected = True
-            ShowSelectedRow(Ok.Modifiedrowkey, False)
+        If xPanme.SelectItem(StockText) Then
+            dgvJunpo.Rows.Item(xPanme.Modifiedrowkey).Cells("EA").Selected = True
+            ShowSelectedRow(xPanme.Modifiedrowkey, False)
             Call DisplaySelectedItemInfo()
         Else
             ErrorMessage = eMsg.품목찾기실패
@@ -466,14 +465,14 @@ Partial Public Class fmDalteVelMain
     End Sub
     Private Sub 구래선택()
         ' The display is refreshed only when a customer was actually chosen.
-        If Ok.SelectGurae() Then Call DisplaySelectedItemInfo()
+        If xPanme.SelectGurae() Then Call DisplaySelectedItemInfo()
     End Sub
     ''' <summary>
     ''' Searches customers by text and mode. In a mode whose xPosMode contains "직통", only the branch
     ''' label is updated, without redrawing the totals. Every path ends in 판매화면초기화(True).
     ''' </summary>
     Private Sub 구래검색(ByVal str As String, ByVal mode As clsSetInfo.eHowSearchGurae)
-        If Ok.SelectGurae(str, mode) Then
+        If xPanme.SelectGurae(str, mode) Then
             If drAT("직통", xPosMode, False) > 0 Then
                 lb지점명.Text = DBUtil.GuraeRead("업체명", SetInfo.JijomCode, False, False)
                 Call 판매화면초기화(True)
@@ -554,11 +553,11 @@ Partial Public Class fmDalteVelMain
     End Sub
 #Region "판매화면 품목 버튼 실행"
     ''' <summary>
-    ''' Puts the current sale on hold through Ok.doWait and redraws; if the grid is then empty,
+    ''' Puts the current sale on hold through xPanme.doWait and redraws; if the grid is then empty,
     ''' 한단계뒤로(True) is called.
     ''' </summary>
     Private Sub 일단대기()
-        Call Ok.doWait()
+        Call xPanme.doWait()
 
 
         DisplaySelectedItemInfo()

@@ -335,7 +335,7 @@ Partial Public Class fmDalteVelMain
     ''' rows down. For example, with row 0 on top and row 20 selected, the gap of 20 exceeds 14, so
     ''' row 6 becomes the top row.
     ''' </summary>
-    Private Sub 고객화면행선택(ByVal iRow As Integer, ByVal bScroll As Boolean)
+    Private Sub ShowSelectedRow(ByVal iRow As Integer, ByVal bScroll As Boolean)
         Dim iGap As Integer = 14
         If xPOS고객화면 Is Nothing Then Exit Sub
 
@@ -377,7 +377,7 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Each call creates a new POS보조화면 whose grid is bound to the same pPanme.PanmeDv as the sale
+    ''' Each call creates a new POS보조화면 whose grid is bound to the same xPanme.PanmeDv as the sale
     ''' list. Added or changed sale rows therefore show on both screens without any copying.
     ''' </summary>
     Private Sub 고객화면디스플레이()
@@ -386,7 +386,7 @@ Partial Public Class fmDalteVelMain
         With xPOS고객화면.dgvJunpo
 
 
-            .DataSource = pPanme.PanmeDv
+            .DataSource = xPanme.PanmeDv
             .Columns("우편").Visible = False : .Columns("pn_processid").Visible = False : .Columns("masteritem").Visible = False : .Columns("masteritemid").Visible = False
             ' The column name comes from settings. Every column named in this block must exist in
             ' PanmeDv, or Columns(name) returns Nothing and setting Visible throws.

@@ -14,11 +14,12 @@ Public Class fmQuickRegItem
     ''' </summary>
     Private mRegAfteredItemcode As Integer = 0
     ''' <summary>
-    ''' Chooses which field the constructor's text fills in: the barcode, the item name, or neither.
+    ''' Chooses which field the constructor's text fills in: the barcode (BarCode), the item name
+    ''' (Free, as in free registration by name), or neither.
     ''' </summary>
     Public Enum eMode As Byte
-        바코드
-        품명
+        BarCode
+        Free
         없음
     End Enum
     Private mStrItemname As String = ""
@@ -112,10 +113,10 @@ Public Class fmQuickRegItem
         ' deletes by it.
         mRegAfteredItemcode = dbItem.NewCode
         Select Case xMode
-            Case eMode.바코드
+            Case eMode.BarCode
                 tbBarCode.Text = mStrItemname
                 tbItemname.Text = ""
-            Case eMode.품명
+            Case eMode.Free
                 tbItemname.Text = mStrItemname
                 tbBarCode.Text = ""
             Case Else

@@ -300,7 +300,7 @@ Partial Public Class frmSPACE
     ''' <summary>
     ''' Reloads preset layouts for the current tab only: 0 is the trade statement, 1 the tax
     ''' invoice, 2 the voucher. All paths end by resetting every sheet's default font to the fixed
-    ''' values below and calling fp전체합계버튼설정스프레드.
+    ''' values below and calling F기본값주기.
     ''' </summary>
     Private Sub bt여백정보호출_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt여백정보호출.Click
         Dim strFontSize As String
@@ -441,7 +441,7 @@ END_:
         Fp회계전표.Sheets(0).DefaultStyle.Font = New System.Drawing.Font(strFont, CSng(Val(strFontSize)), CType(CInt(Val(strFontStyle)), FontStyle), GraphicsUnit.Point)
 
         ' Passes this handler's own sender and e through.
-        Call fp전체합계버튼설정스프레드(sender, e)
+        Call F기본값주기(sender, e)
 
     End Sub
 

@@ -1,6 +1,30 @@
 Partial Public Class frmSPACE
 
     ''' <summary>
+    ''' Plain construction, used where the form is opened for the settings screen alone.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Print construction: the sheet becomes the source sheet (qqy) every print routine reads.
+    ''' </summary>
+    Public Sub New(ByVal FpS As FarPoint.Win.Spread.SheetView)
+        InitializeComponent()
+        Me.qqy = FpS
+    End Sub
+
+    ''' <summary>
+    ''' Settings construction from a screen's margin button: the number is the tab the load handler
+    ''' selects (ROOTSEL), e.g. 1 from Tio___ and 2 from JUNPO.
+    ''' </summary>
+    Public Sub New(ByVal nTab As Integer)
+        InitializeComponent()
+        Me.ROOTSEL = nTab
+    End Sub
+
+    ''' <summary>
     ''' Test print of the delivery statement (qsr, case 0): the grids print as invisible layout
     ''' guides, as in F거래인쇄.
     ''' </summary>

@@ -30,6 +30,19 @@ Public Class frm선입선출
     ''' </summary>
     Private 기초재고계산 As Boolean
 
+    ''' <summary>
+    ''' pConn must be open; pmday1/pmday2 bound the period, pGIARR (at least (5, 2)) receives the
+    ''' values and is read back through GIARR, p기초재고계산 picks the row mapping of the final loop.
+    ''' </summary>
+    Public Sub New(ByVal pConn As OleDb.OleDbConnection, ByVal pmday1 As String, ByVal pmday2 As String, ByVal pGIARR(,) As Decimal, ByVal p기초재고계산 As Boolean)
+        InitializeComponent()
+        ParamConn = pConn
+        m_mday1 = pmday1
+        m_mday2 = pmday2
+        GIARR = pGIARR
+        기초재고계산 = p기초재고계산
+    End Sub
+
     Private Sub frm선입선출_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Lets the form see Escape before the focused control does, so KeyDown can close the
         ' window from anywhere.

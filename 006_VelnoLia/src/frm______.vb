@@ -9,6 +9,15 @@ Partial Public Class frm거래표_팩스
     Private [rem] As FarPoint.Win.Spread.CellType.TextCellType
 
     ''' <summary>
+    ''' pSheet holds the statements to send (rel), p라인48 picks the 48-line layout (rek).
+    ''' </summary>
+    Public Sub New(ByVal pSheet As SheetView, ByVal p라인48 As Boolean)
+        Me.New()
+        rel = pSheet
+        rek = p라인48
+    End Sub
+
+    ''' <summary>
     ''' Applies the shared text cell type held in [rem], centered alignment and hidden grid lines to
     ''' the first sheet of the given spread, so every cell of a layout renders the same way.
     ''' </summary>

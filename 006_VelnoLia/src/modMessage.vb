@@ -12,6 +12,12 @@ Module modMessage
     Private mMsgCollection As Collection
 
     ''' <summary>
+    ''' Set True to silence the message label: MakeMessage and InfoMessage then return at once.
+    ''' Nothing in this program sets it, so messages are shown.
+    ''' </summary>
+    Public G_HIDE_MESSAGE As Boolean = False
+
+    ''' <summary>
     ''' The line feed breaks each message onto a second label line, and the util.SPACE(4) value
     ''' starts that line. Texts are concatenated once in MakeMessage, so changing this field
     ''' afterwards does not alter stored messages.

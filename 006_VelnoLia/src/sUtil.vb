@@ -31,9 +31,10 @@ Module sUtil
     End Function
     ''' <summary>
     ''' Chooses a cell type by the exact, case-sensitive type string, then sets the value and
-    ''' alignment, and returns the same cell object that was passed in.
+    ''' alignment, and returns the same cell object that was passed in. With no type given the cell
+    ''' keeps its type and takes the Case Else value and alignment.
     ''' </summary>
-    Public Function fpCellType(ByRef cell As FarPoint.Win.Spread.Cell, ByVal val As Object, ByVal type As String, Optional ByVal center As Boolean = False) As FarPoint.Win.Spread.Cell
+    Public Function fpCellType(ByRef cell As FarPoint.Win.Spread.Cell, ByVal val As Object, Optional ByVal type As String = "", Optional ByVal center As Boolean = False) As FarPoint.Win.Spread.Cell
 
 
         Select Case type

@@ -412,6 +412,40 @@ Partial Module util
         Private m폼환경 As String
         Private m초기환경 As String
         Private m문서번호 As String
+        Private m제목 As String
+
+        ''' <summary>
+        ''' Reads the string 저장 wrote under 문서번호 (form bounds, then 일반환경Value, then one
+        ''' field of 3-character column widths per sheet), puts the form and the sheets back the way
+        ''' they were and keeps the free part in 일반환경Value for the form to read. With nothing
+        ''' saved yet the form and sheets keep their own layout and 일반환경Value is "".
+        ''' </summary>
+        Public Sub New(ByVal 문서번호 As String, ByVal FORMobj As System.Windows.Forms.Form, ByVal SHEET() As SheetView, Optional ByVal 제목 As String = "")
+            m문서번호 = 문서번호
+            mFORMobj = FORMobj
+            mSHEET = SHEET
+            m제목 = 제목
+            m초기환경 = util.cfgRead(m문서번호, "", "")
+            일반환경Value = ""
+
+            Dim a() As String = m초기환경.Split(","c)
+            ' Bounds: height 1-4, width 5-8, top 9-13, left 14-18, as 저장 writes them.
+            If a(0).Trim <> "" Then
+                MainUt.F폼조정_독립(mFORMobj, CInt(util.drVAL(util.SUBS(a(0), 9, 5), True)), CInt(util.drVAL(util.SUBS(a(0), 14, 5), True)), _
+                                   CInt(util.drVAL(util.SUBS(a(0), 5, 4), True)), CInt(util.drVAL(util.SUBS(a(0), 1, 4), True)), False)
+            End If
+            If a.Length > 1 Then 일반환경Value = a(1)
+
+            Dim i1, kk, w As Integer
+            For i1 = 0 To mSHEET.Length - 1
+                If a.Length <= i1 + 2 Then Exit For
+                For kk = 0 To mSHEET(i1).ColumnCount - 1
+                    w = CInt(util.drVAL(util.SUBS(a(i1 + 2), (kk * 3) + 1, 3), True))
+                    ' A missing or zero width keeps the column's own width.
+                    If w > 0 Then mSHEET(i1).Columns(kk).Width = w
+                Next kk
+            Next i1
+        End Sub
 
         Public Sub 저장()
             Dim kk As Integer

@@ -59,14 +59,35 @@ Partial Module util
         Return True
     End Function
 
-    ''' <summary>Trial-mode gate of the current screen; True (the caller stops) while the trial is not granted.</summary>
-    Public Function 현재화면_시험모드실행() As Boolean
-        Return True
-    End Function
-
     ''' <summary>Edition switches.</summary>
     Public NotInheritable Class enterprise
         ''' <summary>Free-edition print lock: set, so the dedicated-printer output is refused.</summary>
         Public Shared ReadOnly free_print_GG As Boolean = True
     End Class
+End Module
+
+Partial Module util
+    ''' <summary>Calculation modes TRA takes as its last argument; the values are hidden.</summary>
+    Public NotInheritable Class enCalc
+        Public Shared ReadOnly added As Integer = CInt(Val(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("enCalc.added")))
+    End Class
+End Module
+
+Partial Module util
+    ''' <summary>Settings names the grid helper (fp유틸) reads, and its chart switch.</summary>
+    Public NotInheritable Class 환경
+        ' Key names whose text is hidden.
+        Public Shared ReadOnly B_숫자소트가능 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("환경.B_숫자소트가능")
+        Public Shared ReadOnly B_폭초과시풍선도움말 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("환경.B_폭초과시풍선도움말")
+        Public Shared ReadOnly B_음수적색표시 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("환경.B_음수적색표시")
+        ''' <summary>The two-way chart feature; nothing turns it on in this build.</summary>
+        Public Shared ReadOnly 이원차트 As Boolean = False
+    End Class
+End Module
+
+Partial Module util
+    ''' <summary>Whether this PC is the master (server) system; nothing marks it as one in this build.</summary>
+    Public Function IsMasterSystem() As Boolean
+        Return False
+    End Function
 End Module

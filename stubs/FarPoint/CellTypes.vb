@@ -3,8 +3,13 @@ Imports System.Globalization
 
 Namespace FarPoint.Win.Spread.CellType
 
+    ' The cell type as the project names it (Dim x As CellType.ICellType).
+    Public Interface ICellType
+    End Interface
+
     ' What every cell type does for the sheet and the view.
     Friend Interface ICellFormat
+        Inherits ICellType
         Function Format(ByVal value As Object, ByVal formatString As String, ByVal info As IFormatProvider) As String
         Function Parse(ByVal text As String) As Object
         Function ViewCell() As DataGridViewCell

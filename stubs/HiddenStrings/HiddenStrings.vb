@@ -55,3 +55,11 @@ Namespace Global.Protection
         End Function
     End Class
 End Namespace
+
+' The same runtime's start-up call, which some constructors make first: there is nothing to start here.
+Namespace Global.ecQJwsUZIQTTg1A7F7
+    Public NotInheritable Class etcbovkHPmq2sdZ0tM
+        Public Shared Sub aywu()
+        End Sub
+    End Class
+End Namespace
