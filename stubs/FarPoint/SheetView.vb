@@ -178,6 +178,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     Public Class SheetView
+        Implements System.ComponentModel.ISupportInitialize
         Friend Data As Area
         Friend ColumnHeaderArea As Area
         Friend RowHeaderArea As Area
@@ -711,6 +712,12 @@ Namespace FarPoint.Win.Spread
             If sb.Length > 0 Then Clipboard.SetText(sb.ToString())
         End Sub
 
+        ' The designer brackets a sheet's setup with BeginInit/EndInit; the sheet needs nothing done there.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
     End Class
 
     ''' Colours that repeat down the rows of a sheet (row r takes entry r Mod Count of those set).
