@@ -8,6 +8,10 @@ Imports VelnoLia
 ''' </summary>
 Public Class HandlersTests
 
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+    End Sub
+
     Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
 
     ''' <summary>What the control does when the user presses and lets go of a key, a tick comes or a menu opens.</summary>
