@@ -5,8 +5,15 @@
 # server is the same Mono.WebServer code without that TLS part.
 #   web/start.sh [VelnoLia build folder]   start (default: 006_VelnoLia/src/bin/<config>/net48), wait until it answers
 #   web/start.sh stop                      stop what a start began
-# The site is put together in $VELNOLIA_WEB_RUN (default /tmp/velnolia-web): the .asmx files and web.config of
+# The site is put together in $VELNOLIA_WEB_RUN (default /tmp/velnolia-web): the .asmx files, Global.asax and web.config of
 # this folder, and bin/ holding the built VelnoLia.exe with the assemblies beside it.
+# Databases: Global.asax (VelnoLia.WS_Global) sets config.HostConnStr = config.SMARTconnStr at the application's start,
+# as the desktop start does when it stands in for the host server; the OleDb stand-in keeps that SQLOLEDB catalog as
+# the SQLite file site/SMARTDB. Text encoding: the services read Encoding.Default, on the Korean Windows they were
+# written for the ANSI code page 949; Mono takes it from the locale (LC_ALL=ko_KR.EUC-KR, made with
+# `localedef -i ko_KR -f EUC-KR ko_KR.EUC-KR`, gives euc-kr, the same bytes for Hangul; Mono does not know the name
+# CP949). This start keeps the UTF-8 default the clients have too, so both ends agree; FEncry's DES key is not
+# 8 bytes under any code page (15 under 949, 21 under UTF-8), so no code page makes its user keys.
 set -e
 HERE=$(cd "$(dirname "$0")" && pwd)
 RUN=${VELNOLIA_WEB_RUN:-/tmp/velnolia-web}
@@ -25,7 +32,7 @@ if [ ! -f "$BUILD/VelnoLia.exe" ]; then echo "VelnoLia.exe not found in '$BUILD'
 stop
 rm -rf "$RUN/site"
 mkdir -p "$RUN/site/bin" "$RUN/tmp"
-cp "$HERE"/*.asmx "$HERE/web.config" "$RUN/site/"
+cp "$HERE"/*.asmx "$HERE/Global.asax" "$HERE/web.config" "$RUN/site/"
 cp "$BUILD"/*.exe "$BUILD"/*.dll "$RUN/site/bin/" 2>/dev/null || true
 cp "$HERE/nginx.conf" "$RUN/nginx.conf"
 

@@ -1,5 +1,6 @@
 Option Strict Off
 Option Explicit On
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class AskMuiltiSaup
 	Inherits System.Windows.Forms.Form
 

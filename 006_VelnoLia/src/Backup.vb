@@ -276,7 +276,7 @@ Public Class Backup
         lb원본폴더.Text = config.XDBDIR
         dlg원본폴더.SelectedPath = lb원본폴더.Text
 
-        Dim nStart As Integer = Application.StartupPath.LastIndexOf("\")
+        Dim nStart As Integer = Application.StartupPath.LastIndexOf(IO.Path.DirectorySeparatorChar)
         ' Default folder: drive letter, "\BACK\", the virtual-clock year, the last segment of the
         ' startup path, then "_복구". A startup path "C:\Apps\Shop" and drive "D: (data)" give
         ' "D:\BACK\<year>\Shop_복구".
@@ -402,7 +402,7 @@ Public Class Backup
         If Directory.Exists(lb백업폴더.Text) Then
 
             Try
-                Dim nStart As Integer = Application.StartupPath.LastIndexOf("\")
+                Dim nStart As Integer = Application.StartupPath.LastIndexOf(IO.Path.DirectorySeparatorChar)
                 ' This is the folder without the day suffix: "D:\BACK\<year>\Shop_복구" sits beside
                 ' the daily "…_복구05일" folder that holds velnolia.zip.
                 str_백업본사본 = util.drLEFT(cb드라이브.Text, 2) & "\BACK\" & config.x가상시계.Year.ToString & Application.StartupPath.Substring(nStart) & "_복구"
@@ -449,13 +449,13 @@ Public Class Backup
         End If
 
         ' Absolute paths of the settings files bundled with the data files.
-        Dim str As String = App_Path & "\DRCONN.ini" & App_Path & "\DB\DRCONFIG.ini" & App_Path & "\NetWork.ini"
+        Dim str As String = ";" & App_Path & "\DRCONN.ini;" & App_Path & "\DB\DRCONFIG.ini;" & App_Path & "\NetWork.ini"
 
-        str = str & App_Path & "\filelist.ini" & App_Path & "\PosX.ini" & App_Path & "\CommStatus.ini"
-        str = str & App_Path & "\proglist.ini" & App_Path & "\OIL.ini" & App_Path & "\UtilConfig.ini"
-        str = str & App_Path & "\CUSTOM.ini" & App_Path & "\etcAddFunction.ini" & App_Path & "\Call.ini"
+        str = str & ";" & App_Path & "\filelist.ini;" & App_Path & "\PosX.ini;" & App_Path & "\CommStatus.ini"
+        str = str & ";" & App_Path & "\proglist.ini;" & App_Path & "\OIL.ini;" & App_Path & "\UtilConfig.ini"
+        str = str & ";" & App_Path & "\CUSTOM.ini;" & App_Path & "\etcAddFunction.ini;" & App_Path & "\Call.ini"
 
-        str = str & App_Path & "\lormelia.ini"
+        str = str & ";" & App_Path & "\lormelia.ini"
 
         ' The source folder may or may not end with a backslash, so both forms produce the same
         ' pattern path.

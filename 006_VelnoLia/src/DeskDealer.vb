@@ -28,7 +28,7 @@ Public Class DeskDealer
   Dim sv특수업종정보 As String
   Dim sv출고목록_클라우드 As String
   Dim List_전자충전금액 As Object(,)
-  Dim nBuCount As Integer
+  Dim nBuCount As Integer = -1
   Dim nBuGubn As Integer
   Dim List_신규품목 As Object(,)
   Dim ix As Integer
@@ -149,7 +149,7 @@ Public Class DeskDealer
 
 #Region " 각종 event 정의 "
 
-  Private Sub DeskDealer_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub DeskDealer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     '선택된 거래처코드와 거래처의 정보를 전역변수에 담아둔다.
     ssnSANG = CStr(CallByName(DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(635954), p거래처코드, False, False), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(635966), CallType.Get)) '거래처  상호
     ssnSNUM = CStr(CallByName(DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(635978), p거래처코드, False, False), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(635990), CallType.Get)) '거래처  사업번호
@@ -161,7 +161,7 @@ Public Class DeskDealer
     bCBLCHECK = True
   End Sub
 
-  Private Sub cb특수업종_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub cb특수업종_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb특수업종.DropDown
     If config.xJIGWON = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(636024) Then
       Me.lb기존.Visible = False
       Me.lb합계.Visible = False

@@ -75,16 +75,16 @@ Partial Public Class Desk통화관리창
         End Try
 
 
-        ' The string is built in a fixed order: Height, Width, Top and Left, then sFormName, then
-        ' one segment for each option. Keeping this order is what makes the comparison with sCfg0
-        ' meaningful.
+        ' The string is built in a fixed order: Height, Width, Top and Left, then jfm, then
+        ' one segment for each option. Keeping this order is what makes the comparison with jfq
+        ' (the string j폼로드 read under jfr) meaningful.
         Dim sNewCfg As String
         sNewCfg = ""
         sNewCfg += drSTR(Me.Height, 4)
         sNewCfg += drSTR(Me.Width, 4)
         sNewCfg += drSTR(Me.Top, 5)
         sNewCfg += drSTR(Me.Left, 5)
-        sNewCfg += ASPACE(sFormName, 5)
+        sNewCfg += ASPACE(jfm, 5)
         ' Each option adds one of two StringTable strings, chosen by its Checked state, so every
         ' option always adds a segment.
         sNewCfg += StrIF(ck자동.Checked, StringTable.GetString(900072), StringTable.GetString(900078))
@@ -95,8 +95,8 @@ Partial Public Class Desk통화관리창
 
         ' For example, moving the window changes the Top or Left segment, so the strings differ
         ' and cfg stores the new one. An unchanged layout skips the write.
-        If sCfg0 <> sNewCfg Then
-            cfg(sCfg, sNewCfg)
+        If jfq <> sNewCfg Then
+            cfg(jfr, sNewCfg)
         End If
     End Sub
 

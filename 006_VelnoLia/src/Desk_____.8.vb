@@ -29,9 +29,15 @@ Partial Public Class Desk통화관리창
     Private n측정통화시간 As Integer, n측정최대시간 As Integer
     Private n측정시간값 As Long
 
-    ' Blink settings handed to the LED device (자동알림), and the phone LED device.
+    ' Blink settings handed to the LED device (자동알림).
     Private nBlink간격 As Integer, nBlink적색 As Integer, nBlink적횟수 As Integer, nBlink황색 As Integer, nBlink황횟수 As Integer
-    Private j전화 As New MegaLock_LED_test
+
+    ''' <summary>The phone LED device under the name j폼로드 uses: the window's one flasher.</summary>
+    Private ReadOnly Property j전화 As MegaLock_LED_test
+        Get
+            Return flasher
+        End Get
+    End Property
 
     ' One-piece (원피스) incoming call notice.
     Private 원피스콜신규 As Boolean

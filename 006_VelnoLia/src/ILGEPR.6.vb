@@ -554,7 +554,7 @@ Partial Public Class ILGEPR
         If nScd > 0 Then lbTIME.Text = ToTIME(nScd, False)
         If wcb Then
             wdh(False)
-            If cfg숫자("인쇄시에 화면보여주기", Nothing, "") = 0 Then wcv.MdiParent = n메인폼
+            If cfg숫자("인쇄시에 화면보여주기", "0", "") = 0 Then wcv.MdiParent = n메인폼
             wcv.Show()
         End If
     End Sub

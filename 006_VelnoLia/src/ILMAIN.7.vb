@@ -7,7 +7,7 @@ Partial Public Class ILMAIN
     ''' Combo cell type assigned to one cell of every row; its Items list is indexed by transaction
     ''' type minus one to get the type's display text.
     ''' </summary>
-    Dim wmm As FarPoint.Win.Spread.CellType.ComboBoxCellType
+    Dim wmm As New FarPoint.Win.Spread.CellType.ComboBoxCellType
 
     ''' <summary>
     ''' Rows b through c are prepared one at a time, with defaults of 0 and wof() - 1 when left at

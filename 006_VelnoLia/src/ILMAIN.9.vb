@@ -6,7 +6,7 @@ Partial Public Class ILMAIN
     ''' Must already refer to a spread before wnr runs, because wnr adds a new sheet to it and wraps
     ''' it in f2.
     ''' </summary>
-    Private wld As FarPoint.Win.Spread.FpSpread
+    Private wld As New FarPoint.Win.Spread.FpSpread
 
     ''' <summary>
     ''' Builds both grids and then themes the screen. Each helper gets its field tables and its fp정의

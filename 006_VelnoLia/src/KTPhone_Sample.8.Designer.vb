@@ -210,6 +210,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfSMSForwardMissCall_UseOpt.Location = New System.Drawing.Point(200, 8)
         Me.cmbCallConfSMSForwardMissCall_UseOpt.Name = "cmbCallConfSMSForwardMissCall_UseOpt"
+        Me.cmbCallConfSMSForwardMissCall_UseOpt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfSMSForwardMissCall_UseOpt.Items.AddRange(New Object() {"False", "True"})
         Me.cmbCallConfSMSForwardMissCall_UseOpt.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfSMSForwardMissCall_UseOpt.TabIndex = 2
         '
@@ -626,6 +628,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbSMSList_StartIdx.Location = New System.Drawing.Point(104, 221)
         Me.cmbSMSList_StartIdx.Name = "cmbSMSList_StartIdx"
+        Me.cmbSMSList_StartIdx.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbSMSList_StartIdx.Items.AddRange(New Object() {"1", "10", "20", "30", "40", "50", "60", "70", "80", "90"})
         Me.cmbSMSList_StartIdx.Size = New System.Drawing.Size(120, 21)
         Me.cmbSMSList_StartIdx.TabIndex = 57
         '
@@ -633,6 +637,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbSMSList_ItemCnt.Location = New System.Drawing.Point(230, 221)
         Me.cmbSMSList_ItemCnt.Name = "cmbSMSList_ItemCnt"
+        Me.cmbSMSList_ItemCnt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbSMSList_ItemCnt.Items.AddRange(New Object() {"1", "5", "10", "50", "100"})
         Me.cmbSMSList_ItemCnt.Size = New System.Drawing.Size(120, 21)
         Me.cmbSMSList_ItemCnt.TabIndex = 58
         '
@@ -784,6 +790,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbVoiceMsgResult_VoiceMsgType.Location = New System.Drawing.Point(648, 283)
         Me.cmbVoiceMsgResult_VoiceMsgType.Name = "cmbVoiceMsgResult_VoiceMsgType"
+        Me.cmbVoiceMsgResult_VoiceMsgType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVoiceMsgResult_VoiceMsgType.Items.AddRange(New Object() {"1", "2", "3"})
         Me.cmbVoiceMsgResult_VoiceMsgType.Size = New System.Drawing.Size(120, 21)
         Me.cmbVoiceMsgResult_VoiceMsgType.TabIndex = 78
         '
@@ -986,6 +994,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfPermitCallRecvNoti.Location = New System.Drawing.Point(8, 403)
         Me.cmbCallConfPermitCallRecvNoti.Name = "cmbCallConfPermitCallRecvNoti"
+        Me.cmbCallConfPermitCallRecvNoti.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfPermitCallRecvNoti.Items.AddRange(New Object() {"False", "True"})
         Me.cmbCallConfPermitCallRecvNoti.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfPermitCallRecvNoti.TabIndex = 105
         '
@@ -1091,6 +1101,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbLoginStateNotiSecond.Location = New System.Drawing.Point(734, 430)
         Me.cmbLoginStateNotiSecond.Name = "cmbLoginStateNotiSecond"
+        Me.cmbLoginStateNotiSecond.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbLoginStateNotiSecond.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
         Me.cmbLoginStateNotiSecond.Size = New System.Drawing.Size(120, 21)
         Me.cmbLoginStateNotiSecond.TabIndex = 119
         '
@@ -1126,6 +1138,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbLoginIDType.Location = New System.Drawing.Point(386, 461)
         Me.cmbLoginIDType.Name = "cmbLoginIDType"
+        Me.cmbLoginIDType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbLoginIDType.Items.AddRange(New Object() {"0", "1", "2", "3"})
         Me.cmbLoginIDType.Size = New System.Drawing.Size(120, 21)
         Me.cmbLoginIDType.TabIndex = 124
         '
@@ -1141,6 +1155,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmb_ConnectOpt.Location = New System.Drawing.Point(648, 461)
         Me.cmb_ConnectOpt.Name = "cmb_ConnectOpt"
+        Me.cmb_ConnectOpt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb_ConnectOpt.Items.AddRange(New Object() {"11", "12"})
         Me.cmb_ConnectOpt.Size = New System.Drawing.Size(120, 21)
         Me.cmb_ConnectOpt.TabIndex = 126
         '
@@ -1443,6 +1459,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfStateAbsence_CallAction.Location = New System.Drawing.Point(558, 714)
         Me.cmbCallConfStateAbsence_CallAction.Name = "cmbCallConfStateAbsence_CallAction"
+        Me.cmbCallConfStateAbsence_CallAction.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfStateAbsence_CallAction.Items.AddRange(New Object() {"1", "2", "11"})
         Me.cmbCallConfStateAbsence_CallAction.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfStateAbsence_CallAction.TabIndex = 164
         '
@@ -1450,6 +1468,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfStateAbsence_CallActionVBoxMent.Location = New System.Drawing.Point(684, 714)
         Me.cmbCallConfStateAbsence_CallActionVBoxMent.Name = "cmbCallConfStateAbsence_CallActionVBoxMent"
+        Me.cmbCallConfStateAbsence_CallActionVBoxMent.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfStateAbsence_CallActionVBoxMent.Items.AddRange(New Object() {"2", "3", "4", "5", "13", "14"})
         Me.cmbCallConfStateAbsence_CallActionVBoxMent.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfStateAbsence_CallActionVBoxMent.TabIndex = 165
         '
@@ -1481,6 +1501,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfOffline_CallAction.Location = New System.Drawing.Point(220, 745)
         Me.cmbCallConfOffline_CallAction.Name = "cmbCallConfOffline_CallAction"
+        Me.cmbCallConfOffline_CallAction.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfOffline_CallAction.Items.AddRange(New Object() {"0", "1", "2", "11"})
         Me.cmbCallConfOffline_CallAction.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfOffline_CallAction.TabIndex = 169
         '
@@ -1512,6 +1534,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfCallBusy_CallAction.Location = New System.Drawing.Point(674, 745)
         Me.cmbCallConfCallBusy_CallAction.Name = "cmbCallConfCallBusy_CallAction"
+        Me.cmbCallConfCallBusy_CallAction.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfCallBusy_CallAction.Items.AddRange(New Object() {"9", "1", "2", "11"})
         Me.cmbCallConfCallBusy_CallAction.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfCallBusy_CallAction.TabIndex = 173
         '
@@ -1543,6 +1567,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfCallForwardNoAnswer_UseOpt.Location = New System.Drawing.Point(220, 776)
         Me.cmbCallConfCallForwardNoAnswer_UseOpt.Name = "cmbCallConfCallForwardNoAnswer_UseOpt"
+        Me.cmbCallConfCallForwardNoAnswer_UseOpt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfCallForwardNoAnswer_UseOpt.Items.AddRange(New Object() {"False", "True"})
         Me.cmbCallConfCallForwardNoAnswer_UseOpt.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfCallForwardNoAnswer_UseOpt.TabIndex = 177
         '
@@ -1558,6 +1584,8 @@ Partial Class KTPhone_Sample
         '
         Me.cmbCallConfCallForwardNoAnswer_NoAnswerSecond.Location = New System.Drawing.Point(462, 776)
         Me.cmbCallConfCallForwardNoAnswer_NoAnswerSecond.Name = "cmbCallConfCallForwardNoAnswer_NoAnswerSecond"
+        Me.cmbCallConfCallForwardNoAnswer_NoAnswerSecond.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCallConfCallForwardNoAnswer_NoAnswerSecond.Items.AddRange(New Object() {"1", "5", "10", "15", "20"})
         Me.cmbCallConfCallForwardNoAnswer_NoAnswerSecond.Size = New System.Drawing.Size(120, 21)
         Me.cmbCallConfCallForwardNoAnswer_NoAnswerSecond.TabIndex = 179
         '

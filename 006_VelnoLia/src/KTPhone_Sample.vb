@@ -101,7 +101,7 @@ Partial Friend Class KTPhone_Sample
     ''' Closing each child raises its Closed handler, which builds a replacement; the two
     ''' assignments that follow then clear the fields.
     ''' </summary>
-    Private Sub KTPhone_Sample_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KTPhone_Sample_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         g_pUserMsgWnd.Close()
         g_pCIDWnd.Close()
         g_pUserMsgWnd = Nothing

@@ -3,6 +3,8 @@ Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
     Public Sub New()
+        ' The keys of the saved window layout (F폼조정Main, F환경저장) are texts no part holds: the hidden-string runtime's marker stands for them.
+        str_FORMCFG = {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("str_FORMCFG")}
         InitializeComponent()
         afkm()
     End Sub

@@ -165,14 +165,14 @@ Partial Module MainUt
     End Function
 
     ''' <summary>
-    ''' The controls are passed as Object, so 보이기 and Enabled are resolved by late binding at run
+    ''' The controls are passed as Object, so Visible and Enabled are resolved by late binding at run
     ''' time.
     ''' </summary>
     Public Sub F복수공급자컨트롤제어(ByVal ParamArray all컨트롤() As Object)
         For IQ As Integer = 0 To all컨트롤.GetUpperBound(0)
             ' Visibility requires both the 복수공급자권한부여 permission and x복수공급자고정 = 0. Enabling is
             ' decided separately below.
-            all컨트롤(IQ).보이기 = ChkPass("복수공급자권한부여", 74, "") AndAlso (x복수공급자고정 = 0) 'VIP사용자에게만 보여준다.
+            all컨트롤(IQ).Visible = ChkPass("복수공급자권한부여", 74, "") AndAlso (x복수공급자고정 = 0) 'VIP사용자에게만 보여준다.
             If svRCOMP = 0 Or VIP유료(False) = False Then
                 ' While disabled, 단계조회사용 is reset to 0; this happens once for every control
                 ' passed.

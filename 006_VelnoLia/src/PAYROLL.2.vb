@@ -7,6 +7,8 @@ Partial Class PAYROLL
         MyBase.New()
         InitializeComponent()
         Me.WORK = WORK
+        ' The database connection every query of the screen opens and closes (cn1 is never made elsewhere).
+        cn1 = New OleDb.OleDbConnection(config.ConnStr)
     End Sub
 
 End Class

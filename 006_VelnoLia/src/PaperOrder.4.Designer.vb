@@ -211,6 +211,8 @@ Partial Class PaperOrder
         'FpS
         '
         Me.FpS.SheetName = "FpS"
+        Me.FpS.RowCount = 28
+        Me.FpS.ColumnCount = 8
         '
         'PaperOrder
         '

@@ -40,7 +40,7 @@ Public Class SERIAL
     Private aV_삭제할row() As Integer
     Private aV_fp유틸 As fp유틸
 
-    Private Sub SERIAL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SERIAL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Lets the form see key events before its child controls do.
         Me.KeyPreview = True
         '겸색어 설정 
@@ -470,7 +470,7 @@ Public Class SERIAL
         End Select
     End Sub
 
-    Private Sub SERIAL_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub SERIAL_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' bt저장 is enabled only in input mode. Yes saves first, and Cancel keeps the form open
         ' without saving widths. If that save stops on an empty number, the close still goes
         ' ahead.
@@ -488,7 +488,7 @@ Public Class SERIAL
         Call cfgsaveLOC()
     End Sub
 
-    Private Sub SERIAL_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub SERIAL_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         ' Escape anywhere on the form closes it, as in the grid handler.
         Select Case e.KeyCode
             Case Windows.Forms.Keys.Escape

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class SMS_kt_문자리스트
     Inherits System.Windows.Forms.Form
 

@@ -35,12 +35,12 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Holds the ten recent-search menu items, filled in load order 1 to 10.
     ''' </summary>
-    Private aofb As ArrayList
+    Private aofb As New ArrayList
     ''' <summary>
     ''' Menu items whose Checked state is compared at closing; its index order must match aofh,
     ''' which is built from it.
     ''' </summary>
-    Private aofg As ArrayList
+    Private aofg As New ArrayList
     ''' <summary>
     ''' Snapshot of each aofg item's Checked value as the string "True" or "False", taken after
     ''' FormLoad so that settings FormLoad applies are not logged as changes.

@@ -54,7 +54,7 @@ Partial Public Class ValraTraCredit
     ''' Escape closes as a cancel, so it goes through the unsaved-changes prompt. Releasing any
     ''' other key marks the form as edited, even a key that changes nothing.
     ''' </summary>
-    Private Sub KeyUp_키(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub KeyUp_키(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Select Case e.KeyCode
             Case System.Windows.Forms.Keys.Escape
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel

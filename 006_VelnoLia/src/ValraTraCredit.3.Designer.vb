@@ -4,6 +4,13 @@ Partial Class ValraTraCredit
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        al함수식 = New ArrayList : xy함수식 = New ArrayList
+        al일반항목 = New ArrayList : xy일반항목 = New ArrayList
+        dict일반항목 = New ArrayList : dict일반항목값 = New ArrayList
+        acwd = New ArrayList : acwe = New ArrayList
+        ' The settings key and default layout of the window are hidden texts.
+        cfgFile = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("cfgFile")
+        DefaultCfg = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("DefaultCfg")
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _

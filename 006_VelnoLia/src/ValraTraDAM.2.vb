@@ -48,7 +48,7 @@ Partial Public Class ValraTraDAM
     ''' state is reset to Normal first so a maximized window does not store its full-screen bounds.
     ''' Config is written only when the string changed.
     ''' </summary>
-    Private Sub D_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub D_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = FormWindowState.Normal
         Dim C As String = ""
         C = C & drSTR(Me.Height, 4)
@@ -58,7 +58,7 @@ Partial Public Class ValraTraDAM
         If cfgDataOld <> C Then cfg(cfgName, C)
     End Sub
 
-    Private Sub Dam_木(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Dam_木(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Select Case e.KeyCode
             Case 27
                 Me.DialogResult = DialogResult.Cancel
@@ -70,7 +70,7 @@ Partial Public Class ValraTraDAM
         End Select
     End Sub
 
-    Private Sub 클러스_화일센터_S_木_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 클러스_화일센터_S_木_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim I, J As Integer, C As String
         fpS.DefaultStyle.Locked = True
         fpS.ColumnHeader.Visible = False

@@ -4,6 +4,11 @@ Partial Class ValraTraDAM
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        arr필드명 = New ArrayList : arr셀주소 = New ArrayList
+        arrDB필드명 = New ArrayList : arrDB셀주소 = New ArrayList
+        ' The settings key and default layout of the window are hidden texts.
+        cfgName = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("cfgName")
+        cfgData = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("cfgData")
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -68,6 +73,8 @@ Partial Class ValraTraDAM
         'fpS
         '
         Me.fpS.SheetName = "fpS"
+        Me.fpS.RowCount = 59
+        Me.fpS.ColumnCount = 39
         '
         'ValraTraDAM
         '

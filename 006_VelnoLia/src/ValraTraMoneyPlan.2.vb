@@ -20,7 +20,7 @@ Partial Public Class ValraTraMoneyPlan
     ''' Setting WindowState to Normal first makes the saved size and position those of the normal
     ''' window, not of a maximized or minimized one.
     ''' </summary>
-    Private Sub ValraTraMoneyPlan_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ValraTraMoneyPlan_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = FormWindowState.Normal
 
         ' The record is height and width in 4 characters each, then top and left in 5 each: 18
@@ -42,7 +42,7 @@ Partial Public Class ValraTraMoneyPlan
     ''' <summary>
     ''' Escape cancels and closes the dialog. Any other key only sets is수정여부.
     ''' </summary>
-    Private Sub Me_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Me_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -52,7 +52,7 @@ Partial Public Class ValraTraMoneyPlan
         End Select
     End Sub
 
-    Private Sub ValraTraMoneyPlan_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ValraTraMoneyPlan_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         fpS.DefaultStyle.Locked = True
         fpS.ColumnHeader.Visible = False
         fpS.RowHeader.Visible = False

@@ -4,6 +4,12 @@ Partial Class ValraTraMoneyPlan
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        arrColName = New ArrayList : arrColPos = New ArrayList
+        arrDBColName = New ArrayList : arrDBColPos = New ArrayList
+        cv체인일반상의서 = New ValraTraCredit
+        ' The settings key and default layout of the window are hidden texts.
+        cfgSaveName = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("cfgSaveName")
+        cfg1 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("cfg1")
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _

@@ -38,7 +38,7 @@ Partial Public Class XBROW
     ''' <summary>
     ''' Holds the ten recent-search menu items, addressed by index 0 to 9.
     ''' </summary>
-    Dim atgn As System.Collections.ArrayList
+    Dim atgn As New System.Collections.ArrayList
     Dim atgq As Object
     Private atgu As Double
     ''' <summary>

@@ -41,9 +41,9 @@ Partial Public Class XBROW
     Private Now열 As Int32
     Private Now행 As Int32
     Private Row번호 As Int32
-    Private atfn As String
-    Private atfo As String
-    Private atfp As String
+    Private atfn As String = ""
+    Private atfo As String = ""
+    Private atfp As String = ""
     Private atfq As String
     Private is데이터수정 As Boolean
     Dim atfs As Int32

@@ -16,7 +16,7 @@ Partial Public Class XVAT
     Private avip As String
     Private aviq As Boolean
     Private avjm As System.Drawing.Color
-    Private avjo As String
+    Private avjo As String = ""
     Private avjx As String
 
     ''' <summary>

@@ -5,13 +5,13 @@ Partial Public Class XVAT
     ''' List of cell positions on the invoice sheet: each entry's (0) is a row and (1) a column;
     ''' fp화면구성 reads it, so it must be filled before that call.
     ''' </summary>
-    Dim avjf As ArrayList
+    Dim avjf As New ArrayList
 
     ''' <summary>
     ''' Combo cell type for the correction-reason cell (10,25); fp화면구성 assigns it and then sets its
     ''' items, so it must already exist when that method runs.
     ''' </summary>
-    Dim avjn As FarPoint.Win.Spread.CellType.ComboBoxCellType
+    Dim avjn As New FarPoint.Win.Spread.CellType.ComboBoxCellType
 
 
     ''' <summary>

@@ -19,16 +19,16 @@ Partial Public Class XVAT
     ''' </summary>
     Private avis As String
     ''' <summary>
-    ''' aviy through avje are column indexes that avki copies into avjf for rows 13 to 16. Because
-    ''' the values are copied when avki runs, they must be set before that call.
+    ''' aviy through avje are the item-row columns (rows 13 to 16) that avki copies into avjf: item,
+    ''' spec, quantity, unit price, supply, VAT and remark, where avob writes them.
     ''' </summary>
-    Private aviy As Integer
-    Private aviz As Integer
-    Private avja As Integer
-    Private avjb As Integer
-    Private avjc As Integer
-    Private avjd As Integer
-    Private avje As Integer
+    Private aviy As Integer = 2
+    Private aviz As Integer = 8
+    Private avja As Integer = 11
+    Private avjb As Integer = 14
+    Private avjc As Integer = 19
+    Private avjd As Integer = 25
+    Private avje As Integer = 30
 
     ''' <summary>
     ''' Each method here returns at once, doing nothing, when the guard call with its own number

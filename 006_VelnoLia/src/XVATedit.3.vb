@@ -20,9 +20,9 @@ Partial Public Class XVATedit
     Private mv시작일 As String, mv종료일 As String
     Private mv시작년 As Integer, mv종료년 As Integer
     Private mv매입매출열 As Integer, mv계정열 As Integer
-    Private mv수량열 As Integer, mv단가열 As Integer
-    Private mv공급가격열 As Integer, mv부가세열 As Integer
-    Private mv비고열 As Integer
+    Private mv수량열 As Integer = 11, mv단가열 As Integer = 14
+    Private mv공급가격열 As Integer = 19, mv부가세열 As Integer = 25
+    Private mv비고열 As Integer = 30
     Private mv총공급가 As Decimal, mv총부가세 As Decimal
     Private mv편집정보 As Object()
 

@@ -12,13 +12,15 @@ Partial Public Class XVATedit
     Dim avrm As String
 
     Dim avsp As Boolean
-    Dim avsw As Integer
-    Dim avsx As Integer
-    Dim avsy As Integer
-    Dim avsz As Integer
-    Dim avta As Integer
-    Dim avtb As Integer
-    Dim avtc As Integer
+    ' Item-row columns (rows 13 to 16), as XVAT writes them into both sheets: item, spec, quantity,
+    ' unit price, supply, VAT, remark.
+    Dim avsw As Integer = 2
+    Dim avsx As Integer = 8
+    Dim avsy As Integer = 11
+    Dim avsz As Integer = 14
+    Dim avta As Integer = 19
+    Dim avtb As Integer = 25
+    Dim avtc As Integer = 30
 
     Dim avtt As System.Drawing.Color
     Dim avtu As System.Drawing.Color
@@ -86,8 +88,8 @@ Partial Public Class XVATedit
         For i = 0 To al입력위치.Count - 1
             Fp수정1S.Cells(al입력위치.Item(i)(0), al입력위치.Item(i)(1)).Locked = True
         Next i
-        입력색 = System.Drawing.Color.FromArgb(Convert.ToInt16("FFEBCD", 16), _
-                Convert.ToInt16("FFEBCD", 16), Convert.ToInt16("FFEBCD", 16))
+        입력색 = System.Drawing.Color.FromArgb(Convert.ToInt16("FF", 16), _
+                Convert.ToInt16("EB", 16), Convert.ToInt16("CD", 16))
         ' Reasons 2, 3, 4 and 6 edit only the first tab: the second tab is disabled and its title
         ' blanked. Reasons 1 and 5 set the customer and the tax-type choices. Any other code
         ' changes neither button's visibility.

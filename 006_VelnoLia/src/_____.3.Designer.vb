@@ -1,6 +1,7 @@
 Option Explicit On 
 Option Strict On
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class 휴폐업조회
     Inherits System.Windows.Forms.Form
 

@@ -8,7 +8,7 @@ Partial Public Class 대용라벨_단가표
     ''' </summary>
     Private awev As Boolean
 
-    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim IsTtt As Boolean
         Dim 병원코드, 병원치과명 As String
         IsTtt = False

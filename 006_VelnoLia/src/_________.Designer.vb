@@ -1,4 +1,5 @@
 <System.Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Naming", "CA1726")> _
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class 대용라벨_제품카드
     Inherits System.Windows.Forms.Form
 

@@ -18,7 +18,7 @@ Partial Public Class frmPRINT
 
     Private qhc As String
     Private qhg As String
-    Private qhh, qhi As String
+    Private qhh As String = "", qhi As String = ""
     Private qho As Boolean
     Private qid, qie, qif As Integer
 

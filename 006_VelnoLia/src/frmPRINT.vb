@@ -120,10 +120,9 @@ Partial Public Class frmPRINT
     Public is읽기전용모드 As Boolean   '직접입력 불가능한 고정 프린트전용 시트
     Public isPDF출력중 As Boolean
     ''' <summary>
-    ''' Arrays such as this one start as Nothing, not empty, so code that reads them must test for
-    ''' Nothing before taking Length or looping over them.
+    ''' Starts empty: F로딩초기화 unlocks the columns listed here and only some callers (WONJANG) list any.
     ''' </summary>
-    Public a직접수정가능컬럼() As Integer
+    Public a직접수정가능컬럼() As Integer = New Integer() {}
     Public is차트지원 As Boolean
 
     '인쇄 옵션
@@ -132,12 +131,12 @@ Partial Public Class frmPRINT
     Public is인쇄일시표시 As Boolean
     Public is헤더 As Boolean
     Public is스킨 As Boolean
-    Public is인쇄가능 As Boolean
-    Public is엑셀출력가능 As Boolean
+    Public is인쇄가능 As Boolean = True 'callers turn printing and Excel off (DeskTop)
+    Public is엑셀출력가능 As Boolean = True
     Public isCSV포맷강제출력 As Boolean
     Public is엑셀헤더표시 As Boolean
     ''' <summary>
-    ''' Like a직접수정가능컬럼, these Integer arrays are Nothing until assigned.
+    ''' These Integer arrays are Nothing until assigned.
     ''' </summary>
     Public arr자동줄연동() As Integer
     Public arr자동줄연동_을지() As Integer

@@ -33,11 +33,11 @@ Partial Public Class frm거래표_팩스
 
     End Sub
 
-    Private Sub frm거래표_팩스_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frm거래표_팩스_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
     End Sub
 
-    Private Sub frm거래표_팩스_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm거래표_팩스_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
        tb상호.Text = p상호
        tb팩스.Text = p팩스
     End Sub

@@ -89,10 +89,16 @@ Partial Class frm거래표_메일_문자_일반용지
         'Fp거래15S
         '
         Me.Fp거래15S.SheetName = "Fp거래15S"
+        ' The statement template: header rows 0-8, 15 item rows from row 9, two footer rows.
+        Me.Fp거래15S.RowCount = 26
+        Me.Fp거래15S.ColumnCount = 27
         '
         'Fp거래48S
         '
         Me.Fp거래48S.SheetName = "Fp거래48S"
+        ' The statement template: header rows 0-8, 48 item rows from row 9, two footer rows.
+        Me.Fp거래48S.RowCount = 59
+        Me.Fp거래48S.ColumnCount = 27
         '
         'frm거래표_메일_문자_일반용지
         '

@@ -89,10 +89,16 @@ Partial Class frm거래표_팩스
         'Fp거래팩스15S
         '
         Me.Fp거래팩스15S.SheetName = "Fp거래팩스15S"
+        ' The statement template: header rows 0-8, 15 item rows from row 9, two footer rows.
+        Me.Fp거래팩스15S.RowCount = 26
+        Me.Fp거래팩스15S.ColumnCount = 27
         '
         'Fp거래팩스48S
         '
         Me.Fp거래팩스48S.SheetName = "Fp거래팩스48S"
+        ' The statement template: header rows 0-8, 48 item rows from row 9, two footer rows.
+        Me.Fp거래팩스48S.RowCount = 59
+        Me.Fp거래팩스48S.ColumnCount = 27
         '
         'frm거래표_팩스
         '

@@ -48,18 +48,27 @@ Partial Class k_hap
         'Fp매출갑S
         '
         Me.Fp매출갑S.SheetName = "Fp매출갑S"
+        ' The summary forms: the cells the print fills reach row 36, column 13 (continuation: 33, 10).
+        Me.Fp매출갑S.RowCount = 37
+        Me.Fp매출갑S.ColumnCount = 14
         '
         'Fp매출을S
         '
         Me.Fp매출을S.SheetName = "Fp매출을S"
+        Me.Fp매출을S.RowCount = 34
+        Me.Fp매출을S.ColumnCount = 11
         '
         'Fp매입갑S
         '
         Me.Fp매입갑S.SheetName = "Fp매입갑S"
+        Me.Fp매입갑S.RowCount = 37
+        Me.Fp매입갑S.ColumnCount = 14
         '
         'Fp전자매출갑S
         '
         Me.Fp전자매출갑S.SheetName = "Fp전자매출갑S"
+        Me.Fp전자매출갑S.RowCount = 37
+        Me.Fp전자매출갑S.ColumnCount = 14
         '
         'k_hap
         '

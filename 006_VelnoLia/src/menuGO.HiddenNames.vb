@@ -2,5 +2,6 @@
 Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Module menuGO
-    Private ReadOnly xWindType As String = HiddenRuntime.eaFkVdCf4("xWindType")
+    ' The window type setting: MainMdi's menu-style switch writes it as "FORM" (0 MDI, 1 wide independent windows, 2 simple menu).
+    Private Const xWindType As String = "FORM"
 End Module

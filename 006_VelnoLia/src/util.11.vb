@@ -27,6 +27,8 @@ Partial Module util
     ''' "20". For example, "850315" gives "19850315" and "050315" gives "20050315".
     ''' </summary>
     Public Function YEAR4(ByVal pDATE As String) As String
+        ' A date that already starts with its four-digit year (DTOC's yyyy-MM-dd, yyyyMMdd) stays as it is.
+        If Len(pDATE) >= 8 AndAlso IsNumeric(drLEFT(pDATE, 4)) Then Return pDATE
         'YYMMDD
         If drLEFT(pDATE, 2) >= "1" And drLEFT(pDATE, 2) <= "7" Then
             YEAR4 = "20" & pDATE

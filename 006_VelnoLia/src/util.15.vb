@@ -80,8 +80,8 @@ Partial Module util
         Public Shared ReadOnly B_숫자소트가능 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("환경.B_숫자소트가능")
         Public Shared ReadOnly B_폭초과시풍선도움말 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("환경.B_폭초과시풍선도움말")
         Public Shared ReadOnly B_음수적색표시 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("환경.B_음수적색표시")
-        ''' <summary>The two-way chart feature; nothing turns it on in this build.</summary>
-        Public Shared ReadOnly 이원차트 As Boolean = False
+        ''' <summary>Guard of fp유틸.fp정의 and F항목변경값불러오기 (they exit when it is off): on, so every grid gets its columns.</summary>
+        Public Shared ReadOnly 이원차트 As Boolean = True
     End Class
 End Module
 

@@ -248,6 +248,8 @@ Partial Module util
         ' Keys are cut to 10 characters before writing; cfgRead and cfg숫자 cut them the same way,
         ' so long names still meet.
         cField = drLEFT(cField, 10)
+        ' An empty key names no setting (as in cfgRead): nothing is written.
+        If cField.Trim = "" Then Return ""
 
         ' Creates the shared INI object on first use. cfgRead opens the same file under a
         ' lower-case name, which Windows treats as the same file, so whichever runs first creates

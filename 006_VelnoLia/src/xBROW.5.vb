@@ -18,7 +18,7 @@ Partial Public Class XBROW
     Private nst1 As Long
     Private snow1 As Date
 
-    Private dt_ALDAVEL As DataTable
+    Private dt_ALDAVEL As New DataTable
 
     Private sTEMP_SQL As String
     Private sPAGE_LINE_DEFAULT As String

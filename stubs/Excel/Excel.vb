@@ -1,4 +1,4 @@
-' Stand-in for Excel through COM (Microsoft.Office.Interop.Excel, CreateObject("Excel.Application")): workbooks are written and read as real .xlsx files by ClosedXML.
+' Stand-in for Excel through COM (Microsoft.Office.Interop.Excel, CreateObject("Excel.Application")): workbooks are written and read as real .xlsx files by ClosedXML; older .xls files are read through NPOI.
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports ClosedXML.Excel
@@ -103,7 +103,7 @@ Namespace Microsoft.Office.Interop.Excel
                 Dim ms As New MemoryStream
                 fs.CopyTo(ms)
                 ms.Position = 0
-                xl = New XLWorkbook(ms)
+                xl = If(ExcelFiles.IsBiff(ms), ExcelFiles.FromBiff(ms), New XLWorkbook(ms))
             End Using
             Return Track(New Workbook(mApp, xl, path))
         End Function
@@ -460,6 +460,43 @@ Namespace Microsoft.Office.Interop.Excel
             Dim r As Range = TryCast(cell, Range)
             If r IsNot Nothing Then Return r.Address
             Return CStr(cell).Replace("$", "")
+        End Function
+
+        ''' <summary>True for Excel's older binary format (.xls, an OLE2 compound file); the stream is left at its start.</summary>
+        Function IsBiff(ByVal data As Stream) As Boolean
+            Dim head(7) As Byte
+            Dim n As Integer = data.Read(head, 0, 8)
+            data.Position = 0
+            Return n = 8 AndAlso head.SequenceEqual(New Byte() {&HD0, &HCF, &H11, &HE0, &HA1, &HB1, &H1A, &HE1})
+        End Function
+
+        ''' <summary>The sheets and cell values of an .xls workbook, read by NPOI, as a new workbook.</summary>
+        Function FromBiff(ByVal data As Stream) As XLWorkbook
+            Dim biff As New NPOI.HSSF.UserModel.HSSFWorkbook(data)
+            Dim xl As New XLWorkbook()
+            For i As Integer = 0 To biff.NumberOfSheets - 1
+                Dim src As NPOI.SS.UserModel.ISheet = biff.GetSheetAt(i)
+                Dim dst As IXLWorksheet = xl.Worksheets.Add(src.SheetName)
+                For r As Integer = src.FirstRowNum To src.LastRowNum
+                    Dim row As NPOI.SS.UserModel.IRow = src.GetRow(r)
+                    If row Is Nothing Then Continue For
+                    For Each c As NPOI.SS.UserModel.ICell In row.Cells
+                        Dim cell As IXLCell = dst.Cell(r + 1, c.ColumnIndex + 1)
+                        If c.CellStyle IsNot Nothing AndAlso c.CellStyle.GetDataFormatString() = "@" Then cell.Style.NumberFormat.Format = "@"
+                        Dim kind As NPOI.SS.UserModel.CellType = If(c.CellType = NPOI.SS.UserModel.CellType.Formula, c.CachedFormulaResultType, c.CellType)
+                        Select Case kind
+                            Case NPOI.SS.UserModel.CellType.Numeric
+                                If NPOI.SS.UserModel.DateUtil.IsCellDateFormatted(c) Then cell.SetValue(c.DateCellValue) Else cell.SetValue(c.NumericCellValue)
+                            Case NPOI.SS.UserModel.CellType.String
+                                cell.SetValue(c.StringCellValue)
+                                cell.DataType = XLDataType.Text
+                            Case NPOI.SS.UserModel.CellType.Boolean
+                                cell.SetValue(c.BooleanCellValue)
+                        End Select
+                    Next
+                Next
+            Next
+            Return xl
         End Function
 
         ''' <summary>Like Excel: text that reads as a number becomes a number, except in cells formatted as text ("@").</summary>

@@ -196,6 +196,7 @@ Namespace FarPoint.Win.Spread
         Friend Sub SetText(ByVal r As Integer, ByVal c As Integer, ByVal text As String)
             Dim ct = TryCast(CellTypeAt(r, c), CellType.ICellFormat)
             Dim cd = GetCell(r, c, True)
+            If cd Is Nothing Then Return ' a row or column -1 (no such field) holds nothing
             If text Is Nothing OrElse text = "" Then
                 cd.Value = Nothing
             ElseIf ct IsNot Nothing Then
@@ -221,7 +222,7 @@ Namespace FarPoint.Win.Spread
         Private Sub Each_(ByVal act As Action(Of CellData))
             For r = R1 To R2
                 For c = C1 To C2
-                    act(Area.GetCell(r, c, True))
+                    Dim cd = Area.GetCell(r, c, True) : If cd IsNot Nothing Then act(cd)
                 Next
             Next
             Area.Sheet.NotifyChanged(False)

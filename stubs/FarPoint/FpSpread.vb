@@ -796,7 +796,7 @@ Namespace FarPoint.Win.Spread
                 AddHandler combo.DropDownClosed, AddressOf Combo_DropDownClosed
                 AddHandler combo.DropDown, AddressOf Combo_DropDown
             End If
-            BeginInvoke(New MethodInvoker(Sub() RaiseEvent EditModeOn(Me, EventArgs.Empty)))
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() RaiseEvent EditModeOn(Me, EventArgs.Empty))) Else RaiseEvent EditModeOn(Me, EventArgs.Empty)
         End Sub
 
         Private Sub UnhookEditor()
@@ -872,7 +872,7 @@ Namespace FarPoint.Win.Spread
 
         Private Sub Grid_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
             Dim sv = ActiveSheet
-            If _syncing OrElse sv Is Nothing Then Return
+            If _syncing OrElse _gridStarting > 0 OrElse sv Is Nothing Then Return
             RaiseEvent SelectionChanging(Me, New SelectionChangingEventArgs)
             sv.Selections.Clear()
             If Grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect Then

@@ -7,7 +7,9 @@ Namespace Global.System.Data.OleDb
     Friend NotInheritable Class JetFunctions
 
         Private Shared _registered As Boolean
-        Private Shared ReadOnly RegisterLock As New Object
+        ' SQLite's one list of functions is shared by every assembly that compiles this stand-in in (program, setup,
+        ' tests), so registering and binding (a connection's Open) lock on an object they all share.
+        Friend Shared ReadOnly RegisterLock As Object = GetType(SqliteFunction)
 
         ''' <summary>Registers every function once; SQLite binds them to each connection opened later.</summary>
         Friend Shared Sub Register()

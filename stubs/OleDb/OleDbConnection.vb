@@ -110,12 +110,13 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' A Windows path as a path of this machine, the way Mono's MONO_IOMAP=all reads it (SQLite
-        ''' opens files itself, without Mono's mapping): "\" becomes "/". A name that differs only
-        ''' in case finds the file or folder that is there, as on Windows.
+        ''' opens files itself, without Mono's mapping): a drive letter is dropped and "\" becomes "/".
+        ''' A name that differs only in case finds the file or folder that is there, as on Windows.
         ''' </summary>
         Friend Shared Function FileOf(dataSource As String) As String
             Dim f As String = dataSource.Trim
             If Path.DirectorySeparatorChar <> "/"c Then Return f
+            If f.Length >= 2 AndAlso f(1) = ":"c AndAlso Char.IsLetter(f(0)) Then f = f.Substring(2)
             f = f.Replace("\"c, "/"c)
             Dim parts() As String = f.Split("/"c)
             Dim cur As String = If(f.StartsWith("/"), "/", "")
@@ -148,7 +149,9 @@ Namespace Global.System.Data.OleDb
             ' Write-ahead logging: as with Jet, a reader left open elsewhere does not stop a write.
             Dim c As New SqliteConnection("Data Source=" & file & ";Version=3;Default Timeout=30;Journal Mode=WAL")
             Try
-                c.Open()
+                SyncLock JetFunctions.RegisterLock
+                    c.Open()
+                End SyncLock
                 Using pragma As New SqliteCommand("PRAGMA busy_timeout = 30000", c)
                     pragma.ExecuteNonQuery()
                 End Using
@@ -170,7 +173,9 @@ Namespace Global.System.Data.OleDb
             End If
             Try
                 ' What this connection wrote goes into the file itself, where a copy of the file finds it.
+                ' A reader still open on it (Jet closes them with the connection) makes SQLite refuse at once.
                 Using cmd As New SqliteCommand("PRAGMA wal_checkpoint(PASSIVE)", Inner)
+                    cmd.CommandTimeout = 0
                     cmd.ExecuteNonQuery()
                 End Using
             Catch ex As SqliteException

@@ -1,13 +1,15 @@
 Imports System.Data.OleDb
 Imports System.Data.SqlClient
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
-''' The setup wizard (ElsaRen): the tables its DBCreate makes in a new local database through the
-''' OleDb stand-in, the parameters DBParaAddsql gives for them, and the key-lock step, which the
-''' device stand-in refuses.
+''' The setup wizard (ElsaRen) as its user runs it: its pages stepped through their own buttons and
+''' handlers, the install step, the key-lock steps (the device stand-in refuses) and the help windows.
+''' Message boxes are answered the way a user would (Yes, else OK) and recorded.
 ''' </summary>
 Public Class SetupWizardTests
+    Implements IDisposable
 
     ' Every table name DBCreate.DBCreate1 knows (its Select Case), in its order.
     Private Shared ReadOnly 테이블 As String() = {"COMMANDER", "MEMOS", "USERSINI", "USERS", "ITEM", "PARTCODE", "GURAE", "SA", "sqMEMBER", "POST",
@@ -15,44 +17,76 @@ Public Class SetupWizardTests
         "JIMOK", "sqGEJONG", "sqCFGSV", "ITSUB", "ITSUB2", "SAPAY2", "ACC05", "SA05", "MISU05", "IL05", "SILSA", "IT05", "IT05001", "ITN05",
         "CID", "SCHEDULE", "VATITEM", "CARD", "BANK", "ITSUB3"}
 
-    Private Shared Function 새데이터베이스() As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "elsaren_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
-        Dim connStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(dir, "DR.mdb")
-        Dim cat As New ADOX.Catalog
-        cat.Create(connStr)
-        Return connStr
-    End Function
+    Private ReadOnly 메시지 As New List(Of String)
+    Private ReadOnly 본창 As New List(Of String)
+    Private ReadOnly 폴더 As String = Path.Combine(Path.GetTempPath(), "elsaren_" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
 
-    ''' <summary> Runs every DBCreate1 statement the way MakeYearTable and SQL테이블작성 do. </summary>
-    Private Shared Function 테이블만들기() As OleDbConnection
-        Dim conn As New OleDbConnection(새데이터베이스())
-        conn.Open()
-        Dim cmd As OleDbCommand = conn.CreateCommand
-        For Each cTable As String In 테이블
-            cmd.CommandText = ElsaRen.DBCreate.DBCreate1(cTable)
-            cmd.ExecuteNonQuery()
-        Next
-        Return conn
-    End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(폴더) Then Directory.Delete(폴더, True)
+    End Sub
 
-    <Fact>
-    Public Sub 새데이터베이스에_DBCreate의_모든테이블이_생긴다()
-        Using conn As OleDbConnection = 테이블만들기()
-            Dim dt As DataTable = conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
-            Dim names As New List(Of String)
-            For Each r As DataRow In dt.Rows
-                names.Add(CStr(r.ItemArray(2)).ToUpper)
-            Next
-            For Each cTable As String In 테이블
-                Assert.Contains(cTable.ToUpper, names)
-            Next
-        End Using
+    ''' <summary>
+    ''' Runs a user's action while a timer on this thread answers each message box of this thread (Yes where
+    ''' it asks, else OK) and closes each window of the given types once no message box is left over it,
+    ''' noting which of its controls are off.
+    ''' </summary>
+    Private Sub 대답하며(ByVal 동작 As Action, ByVal ParamArray 닫을창() As Type)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick,
+            Sub()
+                Dim forms = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Tag Is Nothing AndAlso Not f.InvokeRequired).ToList
+                For Each f In forms.Where(Function(x) x.GetType.Name = "MessageBoxForm")
+                    f.Tag = "answered"
+                    Dim ty = f.GetType
+                    메시지.Add(f.Text & ": " & CStr(ty.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                    Dim b As MessageBoxButtons = ty.GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                    Dim click As String = If(b = MessageBoxButtons.YesNo OrElse b = MessageBoxButtons.YesNoCancel, "YesClick", "OkClick")
+                    ty.GetMethod(click, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f, EventArgs.Empty})
+                Next
+                If forms.Any(Function(x) x.GetType.Name = "MessageBoxForm") Then Return
+                For Each f In forms.Where(Function(x) 닫을창.Contains(x.GetType))
+                    f.Tag = "closed"
+                    본창.Add(f.GetType.Name & ": " & String.Join(", ", f.Controls.Cast(Of Control).Where(Function(c) Not c.Enabled).Select(Function(c) c.Name & " off")))
+                    f.Close()
+                Next
+            End Sub
+        t.Start()
+        Try
+            동작()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary> Opens the wizard on its first page and hands it and its Next button to the test; closes it after. </summary>
+    Private Sub 마법사로(ByVal 단계 As Action(Of ElsaRen.SetupWizard, Button))
+        Directory.CreateDirectory(폴더)
+        Dim w As New ElsaRen.SetupWizard
+        Try
+            w.Show()
+            Dim btNext As Button = w.WizardControl1.Controls.OfType(Of Button).First(Function(b) b.Text = w.WizardControl1.NextText)
+            단계(w, btNext)
+        Finally
+            w.lb설치폴더.Text = 폴더
+            대답하며(AddressOf w.Close)
+            w.Dispose()
+        End Try
     End Sub
 
     <Fact>
     Public Sub DBParaAddsql의_매개변수마다_DBCreate의_열이_있다()
-        Using conn As OleDbConnection = 테이블만들기()
+        Dim cat As New ADOX.Catalog
+        Directory.CreateDirectory(폴더)
+        Dim connStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & 폴더 & "DR.mdb"
+        cat.Create(connStr)
+        Using conn As New OleDbConnection(connStr)
+            conn.Open()
+            Dim cmdCreate As OleDbCommand = conn.CreateCommand
+            For Each cTable As String In 테이블
+                cmdCreate.CommandText = ElsaRen.DBCreate.DBCreate1(cTable)
+                cmdCreate.ExecuteNonQuery()
+            Next
             For Each cTable As String In 테이블
                 Dim dt As New DataTable
                 Using ap As New OleDbDataAdapter("select * from " & cTable, conn)
@@ -69,28 +103,131 @@ Public Class SetupWizardTests
     End Sub
 
     ''' <summary>
+    ''' The demo install, page by page, up to "설치시작": the install step unpacks the program and its database
+    ''' (dr.mdb) from the install archive LormeLia.zip next to the setup, which is not here, so it says so, goes
+    ''' back to the summary page and leaves no database and no settings file behind.
+    ''' </summary>
+    <Fact>
+    Public Sub 설치시작은_설치압축파일이_없으면_요약쪽으로_돌아간다()
+        마법사로(
+            Sub(w, btNext)
+                w.btnDemo.PerformClick()
+                w.rd동의함.Checked = True
+                btNext.PerformClick()
+                Assert.Equal(5, w.WizardControl1.SelectedPageIndex)
+                w.rdLite.Checked = True
+                btNext.PerformClick()
+                Assert.Equal(9, w.WizardControl1.SelectedPageIndex)
+                ' The folder the user picks with "설치자료위치변경" (the C:\DrNet\ default is no folder here).
+                w.lb설치폴더.Text = 폴더
+                w.lbMDB폴더.Text = 폴더
+                대답하며(AddressOf btNext.PerformClick)
+                Assert.Equal(9, w.WizardControl1.SelectedPageIndex)
+                Assert.Single(메시지)
+                Assert.EndsWith("LormeLia.zip없습니다", 메시지(0))
+                Assert.Empty(Directory.GetFiles(폴더))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' With the full install chosen and the terms accepted, Next probes lock slots 7 to 9; no slot
     ''' answers, so the wizard goes on to page 2, where the product number is typed in.
     ''' </summary>
     <Fact>
     Public Sub 키락단계는_제품번호입력으로_돌린다()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "elsaren_" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
-        Directory.CreateDirectory(dir)
-        Dim w As New ElsaRen.SetupWizard
-        Try
-            w.Show()
-            w.btn경영박사설치.PerformClick()
-            Assert.Equal(1, w.WizardControl1.SelectedPageIndex)
-            w.rd동의함.Checked = True
-            Dim btNext As Button = w.WizardControl1.Controls.OfType(Of Button).First(Function(b) b.Text = w.WizardControl1.NextText)
-            btNext.PerformClick()
-            Assert.Equal(2, w.WizardControl1.SelectedPageIndex)
-            Assert.False(w.rd2007.Checked OrElse w.rd서버.Checked OrElse w.rd라이트.Checked)
-        Finally
-            w.lb설치폴더.Text = dir
-            w.WizardControl1.SelectedPageIndex = 11
-            w.Close()
-            w.Dispose()
-        End Try
+        마법사로(
+            Sub(w, btNext)
+                w.btn경영박사설치.PerformClick()
+                Assert.Equal(1, w.WizardControl1.SelectedPageIndex)
+                w.rd동의함.Checked = True
+                btNext.PerformClick()
+                Assert.Equal(2, w.WizardControl1.SelectedPageIndex)
+                Assert.False(w.rd2007.Checked OrElse w.rd서버.Checked OrElse w.rd라이트.Checked)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The product-number licence step on page 2: after the user confirms the business number, the wizard
+    ''' asks the licence server for its time and the key; the server is not reachable here, so it says so and
+    ''' the user stays on page 2.
+    ''' </summary>
+    <Fact>
+    Public Sub 제품번호인증은_인증서버에_닿지않으면_제품번호쪽에_남는다()
+        마법사로(
+            Sub(w, btNext)
+                w.btn경영박사설치.PerformClick()
+                w.rd동의함.Checked = True
+                btNext.PerformClick()
+                w.rd경영박사ERP.Checked = True
+                w.tb제품번호1.Text = "1234"
+                w.tb제품번호2.Text = "5678"
+                w.tb제품번호3.Text = "9012"
+                w.tb사업번호1.Text = "123"
+                w.tb사업번호2.Text = "45"
+                w.tb사업번호3.Text = "67891"
+                w.tb상호.Text = "시험상사"
+                대답하며(AddressOf btNext.PerformClick)
+                Assert.Equal(2, w.WizardControl1.SelectedPageIndex)
+                Assert.Equal(2, 메시지.Count)
+                Assert.Equal("123-45-67891: 위 사업자번호(휴대폰)로 경영박사를 사용 및 등록할까요?", 메시지(0))
+                Assert.Contains(": 시계동기화 오류 ", 메시지(1))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' On the key-lock page (reached by its link on page 2) the lock of the chosen product is written and read
+    ''' back; the device refuses, so the wizard shows its own refusal and stays on that page.
+    ''' </summary>
+    <Fact>
+    Public Sub 키락쪽은_키락이_응답하지않으면_인식불가로_남는다()
+        마법사로(
+            Sub(w, btNext)
+                w.btn경영박사설치.PerformClick()
+                w.rd동의함.Checked = True
+                btNext.PerformClick()
+                대답하며(Sub() w.llb키락전환.GetType.GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.llb키락전환, New Object() {New LinkLabelLinkClickedEventArgs(w.llb키락전환.Links(0))}))
+                Assert.Equal(4, w.WizardControl1.SelectedPageIndex)
+                w.rd2007.Checked = True
+                대답하며(AddressOf btNext.PerformClick)
+                Assert.Equal(4, w.WizardControl1.SelectedPageIndex)
+                Assert.Equal(2, 메시지.Count)
+                Assert.StartsWith("경영박사 설치 프로그램 - 인식불가: ", 메시지(1))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The wizard's Help button opens the install help window; its list of topics comes from the maker's
+    ''' help board, which is not reachable here, so it shows the error and turns off the list and the
+    ''' button that opens a topic (QNAhelp).
+    ''' </summary>
+    <Fact>
+    Public Sub 도움말버튼은_설치도움말창을_연다()
+        마법사로(
+            Sub(w, btNext)
+                Dim btHelp As Button = w.WizardControl1.Controls.OfType(Of Button).First(Function(b) b.Text = w.WizardControl1.HelpText)
+                대답하며(AddressOf btHelp.PerformClick, GetType(ElsaRen.HelpInstall))
+                Assert.Single(메시지)
+                Assert.Single(본창)
+                Assert.StartsWith("HelpInstall: ", 본창(0))
+                Assert.Contains("cb자주사용 off", 본창(0))
+                Assert.Contains("bt세부내용보기 off", 본창(0))
+                Assert.False(ElsaRen.Config.is설치도움말창)
+            End Sub)
+    End Sub
+
+    ''' <summary> The "?" beside the product number (page 2, full install) opens the product number help. </summary>
+    <Fact>
+    Public Sub 제품번호도움말버튼은_제품번호도움말창을_연다()
+        마법사로(
+            Sub(w, btNext)
+                w.btn경영박사설치.PerformClick()
+                w.rd동의함.Checked = True
+                btNext.PerformClick()
+                w.rd경영박사ERP.Checked = True
+                w.bt제품번호도움말.PerformClick()
+                Dim help As ElsaRen.SerialNumberHelp = Application.OpenForms.OfType(Of ElsaRen.SerialNumberHelp).Single
+                Assert.True(help.Visible)
+                help.Close()
+            End Sub)
     End Sub
 End Class

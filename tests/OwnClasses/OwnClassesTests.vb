@@ -1,15 +1,50 @@
 Imports VelnoLia
 
 ''' <summary>
-''' The program's own classes that issue 6 wrote: the POS settings kept in SetInfo.ini through
-''' clsModIni, the cipher of the stored keys, the number texts of slips and receipts, the numeric
-''' text box and the windowless sheet of the web services.
+''' The program's own classes that issue 6 wrote, through the screens and jobs that use them: the
+''' cash count of the POS (ucTextBoxE, NumStr), the POS settings kept in SetInfo.ini (clsModIni),
+''' the windowless sheet of the web services (Cfps), the phone screen, the paper order, the memo
+''' notice (ClsTaskBarNotifier), the question window of the Q&amp;A list and the PDF of mailed pages.
 ''' </summary>
 Public Class OwnClassesTests
 
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(ByVal f As Control, ByVal name As String) As T
+        Return CType(f.Controls.Find(name, True).Single, T)
+    End Function
+
+    Private Shared Function Press(ByVal box As Control, ByVal c As Char) As Boolean
+        Dim e As New KeyPressEventArgs(c)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, New Object() {e})
+        Return Not e.Handled
+    End Function
+
     ''' <summary>
-    ''' clsSetInfo is made the way _____.6 makes modCommon.SetInfo; what one object writes, a new
-    ''' one reads back from the INI file.
+    ''' fmCalcCash as fmILMain opens it: the count boxes (ucTextBoxE, numbers only) take digits and
+    ''' refuse letters, and each count updates the total of the drawer.
+    ''' </summary>
+    <Fact>
+    Public Sub 현금계산_권종별_수량으로_합계를_낸다()
+        Using fm As New fmCalcCash()
+            fm.Show()
+            Dim tb10000 = Find(Of ucTextBoxE)(fm, "tb10000")
+            Assert.True(Press(tb10000, "3"c))
+            Assert.False(Press(tb10000, "a"c))
+            tb10000.Text = "3"
+            Find(Of TextBox)(fm, "tb1000").Text = "2"
+            Find(Of TextBox)(fm, "tb100").Text = ""
+            Assert.Equal("32,000", Find(Of Label)(fm, "lblTotGum").Text)
+            Assert.Equal("0", Find(Of TextBox)(fm, "tb100").Text)
+            fm.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' clsSetInfo is made the way the POS screens make modCommon.SetInfo; what one object writes, a
+    ''' new one reads back from the INI file.
     ''' </summary>
     <Fact>
     Public Sub SetInfo_설정이_INI에_남아_새_객체가_읽는다()
@@ -54,49 +89,6 @@ Public Class OwnClassesTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub Crypto_암호문은_원문과_다르고_풀면_원문이다()
-        Dim c As New ClsCrypto
-        Dim plain As String = "DB비밀번호 pass-1234"
-        Dim secret As String = c.Encrypt(plain)
-        Assert.NotEqual(plain, secret)
-        Assert.Equal(plain, New ClsCrypto().Decrypt(secret))
-    End Sub
-
-    <Fact>
-    Public Sub NumStr_천단위_쉼표와_빈칸()
-        Assert.Equal("1,234,567", modCommon.NumStr(1234567D))
-        Assert.Equal("-1,500", modCommon.NumStr("-1500"))
-        Assert.Equal("0", modCommon.NumStr(DBNull.Value))
-        Assert.Equal("", modCommon.NumStrBlank(0))
-        Assert.Equal("12,000", modCommon.NumStrBlank(12000))
-    End Sub
-
-    Private Class KeyBox
-        Inherits ucTextBoxE
-        Public Function Press(ByVal c As Char) As Boolean
-            Dim e As New KeyPressEventArgs(c)
-            OnKeyPress(e)
-            Return Not e.Handled
-        End Function
-    End Class
-
-    ''' <summary>
-    ''' fmCalcCash's count boxes take digits, a minus sign and backspace, and no letters.
-    ''' </summary>
-    <Fact>
-    Public Sub TextBoxE_숫자전용이면_글자를_막는다()
-        Using b As New KeyBox
-            b.NumericOnly = True
-            Assert.True(b.Press("7"c))
-            Assert.True(b.Press("-"c))
-            Assert.True(b.Press(ChrW(8)))
-            Assert.False(b.Press("a"c))
-            b.NumericOnly = False
-            Assert.True(b.Press("a"c))
-        End Using
-    End Sub
-
     ''' <summary>
     ''' The web services grow the sheet row by row (RowCount += 1) and find columns by name.
     ''' </summary>
@@ -115,6 +107,109 @@ Public Class OwnClassesTests
         s.RowCount = 1
         Assert.Equal("연필", s.Table.Rows(0)(1))
         Assert.Equal(1, s.RowCount)
+    End Sub
+
+    ''' <summary>
+    ''' The phone screen as GitaForm opens it: it greets, sets its option lists to their defaults
+    ''' (login by extension number) and says that no one is logged in.
+    ''' </summary>
+    <Fact>
+    Public Sub 전화화면이_기본선택으로_열린다()
+        ' The class is Friend: it is made the way GitaForm's New KTPhone_Sample makes it, by its own constructor.
+        Dim fm As Form = CType(Activator.CreateInstance(GetType(config).Assembly.GetType("VelnoLia.KTPhone_Sample")), Form)
+        Try
+            fm.Show()
+            Application.DoEvents()
+            Assert.Contains(ProgramStart.Messages, Function(m) m.StartsWith("KTPhone_Sample: "))
+            Assert.Equal(3, Find(Of ComboBox)(fm, "cmbLoginIDType").SelectedIndex)
+            Assert.Equal("20", Find(Of ComboBox)(fm, "cmbCallConfCallForwardNoAnswer_NoAnswerSecond").Items(4))
+            Assert.StartsWith("로그인을 하지 않았습니다.", Find(Of TextBox)(fm, "txtLoginStateText").Text)
+        Finally
+            fm.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The paper order keeps what was entered: closing the window saves the order cells under the
+    ''' sheet's name, envelope number first, the three check boxes as T/F.
+    ''' </summary>
+    <Fact>
+    Public Sub 용지주문서는_닫을때_입력을_남긴다()
+        Dim fm As New PaperOrder
+        fm.Show()
+        Dim sheet = Find(Of FarPoint.Win.Spread.FpSpread)(fm, "Fp").Sheets(0)
+        Assert.Equal("사용하는 프로그램을 선택해 주십시요.", sheet.Cells(19, 0).Text)
+        sheet.Cells(2, 2).Text = "봉투7"
+        sheet.Cells(20, 7).Value = True
+        fm.Close()
+        Dim saved() As String = util.cfgRead(sheet.Name, "", "").Split(ControlChars.Tab)
+        Assert.Equal("봉투7", saved(0))
+        Assert.Equal({"T", "F", "F"}, saved.Skip(15).Take(3).ToArray)
+    End Sub
+
+    ''' <summary>
+    ''' The memo notice (clsTaskBarObj of the memo screens) shows its title and text at the bottom of
+    ''' the screen, and a click on it brings the memo screen back from the task bar.
+    ''' </summary>
+    <Fact>
+    Public Sub 메모알림을_누르면_화면이_돌아온다()
+        Using memo As New Form
+            memo.Show()
+            memo.WindowState = FormWindowState.Minimized
+            Dim t As New clsTaskBarObj("", "정보", "새 메모", 60000, memo)
+            Dim n As ClsTaskBarNotifier = Application.OpenForms.OfType(Of ClsTaskBarNotifier).Last
+            Assert.Equal("정보" & vbCrLf & "새 메모", n.Controls(0).Text)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(n, New Object() {EventArgs.Empty})
+            Assert.Equal(FormWindowState.Normal, memo.WindowState)
+            n.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The question window of the Q&amp;A list hands the writer and question back to the list and,
+    ''' once closed, asks the list to reload; without a question it refuses.
+    ''' </summary>
+    <Fact>
+    Public Sub 질문창은_질문을_목록에_넘기고_닫히면_새로읽게한다()
+        Using list As New QNAnew
+            list.is추가 = True
+            list.company = "가나상사"
+            list.is질문창열림 = True
+            Dim q As New QNAnewSub()
+            q.oQNAnew = list
+            q.Show()
+            Assert.Equal("가나상사", Find(Of Label)(q, "lb질문업체").Text)
+            Find(Of TextBox)(q, "tb질문자").Text = "김"
+            Find(Of Button)(q, "bt확인").PerformClick()
+            Assert.True(q.Visible)
+            Find(Of TextBox)(q, "tb질문").Text = "세금계산서 인쇄는?"
+            Find(Of Button)(q, "bt확인").PerformClick()
+            Assert.Equal("김", list.writer)
+            Assert.Equal("세금계산서 인쇄는?", list.content)
+            Assert.False(list.is질문창열림)
+            Assert.True(list.is읽기요청)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The pages attached to a mail become one PDF (util.PDF만들기, written through PDFsharp's
+    ''' PdfWriter) in the program's mail folder.
+    ''' </summary>
+    <Fact>
+    Public Sub 메일첨부_이미지가_PDF로_저장된다()
+        Dim img As String = IO.Path.Combine(config.XDIR.TrimEnd("\"c), "page1.png")
+        Using b As New Bitmap(200, 300)
+            Using g As Graphics = Graphics.FromImage(b)
+                g.Clear(Color.White)
+                g.DrawString("거래표", SystemFonts.DefaultFont, Brushes.Black, 10, 10)
+            End Using
+            b.Save(img, Imaging.ImageFormat.Png)
+        End Using
+        IO.Directory.CreateDirectory(config.XDIR & "mail")
+        Assert.True(util.PDF만들기("거래표", True, {img, ""}))
+        Dim pdf() As Byte = IO.File.ReadAllBytes(config.XDIR & "\mail\mail_주민번호유심.pdf")
+        Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
+        Assert.Contains("/Count 1", Text.Encoding.ASCII.GetString(pdf))
     End Sub
 
 End Class

@@ -7,31 +7,49 @@ Imports VelnoLia
 ''' So this does by hand what GetDBconfig sets for a local database (the program's folder, the list of per-user
 ''' settings, the connection, the settings file), makes that database with the setup's own table definitions
 ''' (DBCreate), and then runs the program's own steps that follow the check: LoadCfg, PUBARRAY and
-''' MainStart.ThreadMainStart (structure upgrade, base data, year and month checks).
+''' MainStart.ThreadMainStart (structure upgrade, base data, year and month checks). The tables that no code of any
+''' part creates come from the main program's schema file, LORMELIA.sql. The login that follows (LOGO2015.F확인)
+''' stays stopped: its rights check ChkPass("", 64) reaches config.F메뉴포인터, whose menu codes no part holds, and
+''' that ends the program; so no user is logged in (xID is empty).
 ''' </summary>
 Friend Module ProgramStart
 
     Private started As Boolean
+    ''' <summary>The connection string of the database made here (config.ConnStr, until a test points that elsewhere).</summary>
+    Friend Database As String
+    ''' <summary>The message boxes the start itself showed (Messages goes on with those of the tests).</summary>
+    Friend StartMessages() As String
+    Private ReadOnly startLock As New Object
 
     ''' <summary>
     ''' The message boxes the program shows while a test runs (caption: text), each closed as soon as it is seen, so a
     ''' test reads what the program said instead of waiting for a user.
     ''' </summary>
     Friend ReadOnly Messages As New List(Of String)
+    Private ReadOnly seen As New HashSet(Of Form)
     Private ReadOnly answer As New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 200, 200)
 
     Private Sub CloseMessageBoxes(ByVal state As Object)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated AndAlso f.Tag Is Nothing Then
-                f.Tag = "seen"
-                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                SyncLock Messages
-                    Messages.Add(f.Text & ": " & CStr(text))
-                End SyncLock
-                Console.WriteLine("message box " & f.Text & ": " & CStr(text))
-                f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
-            End If
-        Next
+        If Not Threading.Monitor.TryEnter(seen) Then Return
+        Try
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                ' A box another test answers (it tags it) is left to that test; the rest are recorded when first seen
+                ' and closed from the next tick on, again on every tick until gone.
+                If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated AndAlso f.Tag Is Nothing Then
+                    If seen.Add(f) Then
+                        Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                        SyncLock Messages
+                            Messages.Add(f.Text & ": " & CStr(text))
+                        End SyncLock
+                        Console.WriteLine("message box " & f.Text & ": " & CStr(text))
+                    Else
+                        f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                    End If
+                End If
+            Next
+        Finally
+            Threading.Monitor.Exit(seen)
+        End Try
     End Sub
 
     ''' <summary>The tables the setup makes in a new local database, each from its DBCreate template.</summary>
@@ -39,8 +57,15 @@ Friend Module ProgramStart
 
     ''' <summary>Runs once per test run; every screen test calls it first.</summary>
     Friend Sub BehindLicenceCheck()
-        If started Then Return
-        started = True
+        ' Test classes run side by side: a second caller waits until the first has made the database.
+        SyncLock startLock
+            If started Then Return
+            started = True
+            Start()
+        End SyncLock
+    End Sub
+
+    Private Sub Start()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "VelnoLia_" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(dir)
         IO.Directory.CreateDirectory(IO.Path.Combine(dir, "LOG"))
@@ -50,7 +75,10 @@ Friend Module ProgramStart
         config.x개별환경리스트 = New ArrayList From {"부가세처리", "임시재고담당자", "호수보기처리", "사용하지않음"}
         config.x개별환경리스트.Sort()
         config.XDB = "Access"
+        ' What MainStart.ReadyHost시계 leaves when the maker's host server can't be reached (it never can be here).
+        config.is호스트OK = False
         config.ConnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & config.XDIR & "LORMELIA.MDB"
+        Database = config.ConnStr
 
         Dim cat As New ADOX.Catalog
         cat.Create(config.ConnStr)
@@ -61,14 +89,23 @@ Friend Module ProgramStart
                 cmd.CommandText = DBCreate.DBCreate1(t)
                 cmd.ExecuteNonQuery()
             Next
+            ' The main program's tables that no code creates ship with it as 006_VelnoLia/src/LORMELIA.sql, one statement a line.
+            For Each t In IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ProgramStart).Assembly.Location), "..", "..", "..", "..", "006_VelnoLia", "src", "LORMELIA.sql"))
+                If t.StartsWith("CREATE") Then cmd.CommandText = t : cmd.ExecuteNonQuery()
+            Next
         End Using
 
         config.ini = New Dr_ini(config.XDIR & "dr200.ini")
         config.ini.F공통처리초기화읽기("", False)
         LoadCfg(True)
+        ' LOGO2015.F체크퇴근's part that the screens read (the staff list and this PC's staff code).
+        MainStart.F직체크()
         Initial.PUBARRAY()
         Dim s As New MainStart
         s.ThreadMainStart()
+        SyncLock Messages
+            StartMessages = Messages.ToArray
+        End SyncLock
     End Sub
 
 End Module

@@ -1,5 +1,5 @@
 ' The settings the files read (web service addresses of the SOAP clients), in the shape Visual Studio generates;
-' every address points at this machine's own services (xsp4 on 127.0.0.1:8080, see web/).
+' every address points at this machine's own services (web/start.sh, on 127.0.0.1:8080).
 Option Strict On
 Option Explicit On
 

@@ -1,0 +1,191 @@
+Imports System.IO
+Imports VelnoLia
+
+''' <summary>
+''' Issue 7 through the program's own code behind the licence check: the Backup screen zips the data
+''' and its restore path puts it back; the estimate print's Excel output draws the slip barcode into a
+''' workbook that opens again; the screens of the telecom and browser stand-ins open and see no device.
+''' </summary>
+Public Class OutsideScreenTests
+    Implements IMessageFilter
+
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+        If config.aJigwon Is Nothing Then MainStart.F직체크()
+        ' The database folder that GetDBconfig reads from the settings of a local install.
+        If util.cfgRead("DBDIR", "", "") = "" Then util.cfg("DBDIR", config.XDIR)
+    End Sub
+
+    ''' <summary>
+    ''' The answers a user gives to the program's questions. ProgramStart closes every box (which
+    ''' answers Cancel) through the message queue; this filter sees that message before it runs.
+    ''' </summary>
+    Private ReadOnly answers As New Dictionary(Of String, DialogResult)
+    Private ReadOnly answered As New HashSet(Of Form)
+
+    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated AndAlso answers.ContainsKey(f.Text) AndAlso answered.Add(f) Then
+                f.DialogResult = answers(f.Text)
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Backup zips the database folder's data files and the program's settings into the chosen
+    ''' folder; the restore screen, opened the way the Recover screen opens it, puts the data back and
+    ''' asks the program to end.
+    ''' </summary>
+    <Fact>
+    Public Sub Backup_ZipsTheData_AndRestoreBringsItBack()
+        Dim data As String = config.XDIR & "장부.dr"
+        Dim ini As String = Path.Combine(Application.StartupPath, "lormelia.ini")
+        Dim madeIni As Boolean = Not File.Exists(ini)
+        Dim settings As Dr_ini = config.ini
+        File.WriteAllText(data, "백업한 자료")
+        If madeIni Then File.WriteAllText(ini, "[x]")
+        Application.AddMessageFilter(Me)
+        answers("백업확인") = DialogResult.Yes
+        answers("복구진행") = DialogResult.Yes
+        Try
+            ' ChkPass("6L") would end the program (F메뉴포인터 knows no such code): both open as the emergency path does.
+            Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
+            b.is긴급복구 = True
+            b.Show()
+            b.lb백업폴더.Text = config.XDIR & "BACK\"
+            b.bt백업.PerformClick()
+            b.Close()
+            Assert.True(File.Exists(config.XDIR & "BACK\velnolia.zip"))
+
+            File.WriteAllText(data, "나중에 망가진 자료")
+            Dim r As New Backup("자료백업", False, False)
+            r.is긴급복구 = True
+            r.Show()
+            r.lb백업폴더.Text = config.XDIR & "BACK\"
+            r.bt복구.PerformClick()
+
+            Assert.True(r.IsDisposed)
+            Assert.Equal("백업한 자료", File.ReadAllText(data))
+            Assert.True(config.x종료)
+        Finally
+            Application.RemoveMessageFilter(Me)
+            config.x종료 = False
+            config.ini = settings
+            If madeIni Then File.Delete(ini)
+            File.Delete(Path.Combine(Application.StartupPath, "DRCONN.ini"))
+            If Directory.Exists(Path.Combine(Application.StartupPath, "mdbdir")) Then Directory.Delete(Path.Combine(Application.StartupPath, "mdbdir"), True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A backup made with a password is restored only with that password: a wrong one stops before
+    ''' any data file is touched.
+    ''' </summary>
+    <Fact>
+    Public Sub Backup_WithPassword_RestoresOnlyWithThatPassword()
+        Dim data As String = config.XDIR & "암호장부.dr"
+        Dim ini As String = Path.Combine(Application.StartupPath, "lormelia.ini")
+        Dim madeIni As Boolean = Not File.Exists(ini)
+        Dim settings As Dr_ini = config.ini
+        File.WriteAllText(data, "암호로 지킨 자료")
+        If madeIni Then File.WriteAllText(ini, "[x]")
+        Application.AddMessageFilter(Me)
+        answers("백업확인") = DialogResult.Yes
+        answers("복구진행") = DialogResult.Yes
+        Try
+            Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
+            b.is긴급복구 = True
+            b.Show()
+            b.lb백업폴더.Text = config.XDIR & "BACK암호\"
+            b.ck압축패스워드입력.Checked = True
+            b.tb암호.Text = "1234" : b.tb암호확인.Text = "1234"
+            b.bt백업.PerformClick()
+            b.Close()
+
+            File.WriteAllText(data, "바뀐 자료")
+            Dim r As New Backup("자료백업", False, False)
+            r.is긴급복구 = True
+            r.Show()
+            r.lb백업폴더.Text = config.XDIR & "BACK암호\"
+            r.ck압축패스워드입력.Checked = True
+            r.tb암호.Text = "9999" : r.tb암호확인.Text = "9999"
+            r.bt복구.PerformClick()
+            Assert.Equal("바뀐 자료", File.ReadAllText(data))
+            Assert.Contains(ProgramStart.Messages, Function(m) m.Contains("파일복구에 실패하였습니다"))
+
+            r.tb암호.Text = "1234" : r.tb암호확인.Text = "1234"
+            r.bt복구.PerformClick()
+            Assert.Equal("암호로 지킨 자료", File.ReadAllText(data))
+        Finally
+            Application.RemoveMessageFilter(Me)
+            config.x종료 = False
+            config.ini = settings
+            If madeIni Then File.Delete(ini)
+            File.Delete(Path.Combine(Application.StartupPath, "DRCONN.ini"))
+            If Directory.Exists(Path.Combine(Application.StartupPath, "mdbdir")) Then Directory.Delete(Path.Combine(Application.StartupPath, "mdbdir"), True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The estimate print's Excel output (ILEST.F증발 with 뒤로쏜바코드자리수 = 1): the slip number is drawn
+    ''' as a Code 128 barcode and placed into the user's workbook, which is saved and opens again.
+    ''' </summary>
+    <Fact>
+    Public Sub ExcelOutput_PutsTheSlipBarcodeIntoTheWorkbook_ThatOpensAgain()
+        Dim book As String = config.XDIR & "전표출력.XLS"
+        ' The user's own output form, an Excel 97 workbook.
+        Dim user As New NPOI.HSSF.UserModel.HSSFWorkbook()
+        user.CreateSheet("견적").CreateRow(0).CreateCell(0).SetCellValue("견적서")
+        Using f As New FileStream(book, FileMode.Create)
+            user.Write(f)
+        End Using
+        ' The user's choice of the program's own Code 128 drawing in BarCodeFunctions.Print128.
+        util.cfg("샘플_오존수", "1")
+
+        ' libgdiplus takes a "\" as part of a file name (MONO_IOMAP maps managed file access only), so
+        ' the program folder is spelled with this system's separator while the picture is made.
+        Dim xdir As String = config.XDIR
+        config.XDIR = xdir.TrimEnd("\"c) & Path.DirectorySeparatorChar
+        Try
+            Dim ex As New EX_InsertPicturesinExcel
+            ex.Barcode(book, "20240305-00012")
+        Finally
+            config.XDIR = xdir
+        End Try
+
+        Dim again As Microsoft.Office.Interop.Excel.Workbook = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(book)
+        Assert.Equal("견적서", again.Worksheets(1).Range("A1").Value)
+        again.Close()
+        Using f As New FileStream(book, FileMode.Open, FileAccess.Read), wb As New ClosedXML.Excel.XLWorkbook(f)
+            Dim read As ZXing.Result = New ZXing.BarcodeReader().Decode(New Bitmap(wb.Worksheet(1).Pictures.Single().ImageStream))
+            Assert.Equal("20240305-00012", read.Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The caller-id and browser screens open; a login reaches no telecom server and a page no
+    ''' browser engine, and the screens say so.
+    ''' </summary>
+    <Fact>
+    Public Sub DeviceScreens_Open_AndTheDevicesAnswerAsDisconnected()
+        Dim kt As New KTOpenAPIVBSample
+        kt.Show()
+        kt.textServerType.Text = "1" : kt.textAuthKey.Text = "key" : kt.textUserID.Text = "user" : kt.textUserPW.Text = "pw"
+        kt.btnLogin.PerformClick()
+        Assert.Equal("False_Web_Connect", kt.textConnectState.Text)
+        kt.Close()
+
+        Dim web As New InterNet("http://127.0.0.1:9/")
+        web.Show()
+        Assert.StartsWith("연결할 수 없습니다", web.lb상태.Text)
+        web.Close()
+
+        For Each f As Form In New Form() {New KTPhone_Sample, New Desk통화관리창, New QNAhelp("http://127.0.0.1:9/guideA.asp?code=12")}
+            f.Show()
+            Assert.True(f.Visible, f.Name)
+            f.Close()
+        Next
+    End Sub
+
+End Class

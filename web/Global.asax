@@ -1,0 +1,1 @@
+<%@ Application Inherits="VelnoLia.WS_Global, VelnoLia" %>
