@@ -33,41 +33,20 @@ Public Class OutsideScreenTests
     End Function
 
     ''' <summary>
-    ''' Backup zips the database folder's data files and the program's settings into the chosen
-    ''' folder; the restore screen, opened the way the Recover screen opens it, puts the data back and
-    ''' asks the program to end.
+    ''' Runs a backup test on a data file holding the given text, with the settings file restore checks for and the
+    ''' answers a user gives to the backup and restore questions; cleans up what restore writes beside the program.
     ''' </summary>
-    <Fact>
-    Public Sub Backup_ZipsTheData_AndRestoreBringsItBack()
-        Dim data As String = config.XDIR & "장부.dr"
+    Private Sub WithBackupRun(ByVal data As String, ByVal text As String, ByVal body As Action)
         Dim ini As String = Path.Combine(Application.StartupPath, "lormelia.ini")
         Dim madeIni As Boolean = Not File.Exists(ini)
         Dim settings As Dr_ini = config.ini
-        File.WriteAllText(data, "백업한 자료")
+        File.WriteAllText(data, text)
         If madeIni Then File.WriteAllText(ini, "[x]")
         Application.AddMessageFilter(Me)
         answers("백업확인") = DialogResult.Yes
         answers("복구진행") = DialogResult.Yes
         Try
-            ' ChkPass("6L") would end the program (F메뉴포인터 knows no such code): both open as the emergency path does.
-            Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
-            b.is긴급복구 = True
-            b.Show()
-            b.lb백업폴더.Text = config.XDIR & "BACK\"
-            b.bt백업.PerformClick()
-            b.Close()
-            Assert.True(File.Exists(config.XDIR & "BACK\velnolia.zip"))
-
-            File.WriteAllText(data, "나중에 망가진 자료")
-            Dim r As New Backup("자료백업", False, False)
-            r.is긴급복구 = True
-            r.Show()
-            r.lb백업폴더.Text = config.XDIR & "BACK\"
-            r.bt복구.PerformClick()
-
-            Assert.True(r.IsDisposed)
-            Assert.Equal("백업한 자료", File.ReadAllText(data))
-            Assert.True(config.x종료)
+            body()
         Finally
             Application.RemoveMessageFilter(Me)
             config.x종료 = False
@@ -79,52 +58,70 @@ Public Class OutsideScreenTests
     End Sub
 
     ''' <summary>
+    ''' Backup zips the database folder's data files and the program's settings into the chosen
+    ''' folder; the restore screen, opened the way the Recover screen opens it, puts the data back and
+    ''' asks the program to end.
+    ''' </summary>
+    <Fact>
+    Public Sub Backup_ZipsTheData_AndRestoreBringsItBack()
+        Dim data As String = config.XDIR & "장부.dr"
+        WithBackupRun(data, "백업한 자료",
+            Sub()
+                ' ChkPass("6L") would end the program (F메뉴포인터 knows no such code): both open as the emergency path does.
+                Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
+                b.is긴급복구 = True
+                b.Show()
+                b.lb백업폴더.Text = config.XDIR & "BACK\"
+                b.bt백업.PerformClick()
+                b.Close()
+                Assert.True(File.Exists(config.XDIR & "BACK\velnolia.zip"))
+
+                File.WriteAllText(data, "나중에 망가진 자료")
+                Dim r As New Backup("자료백업", False, False)
+                r.is긴급복구 = True
+                r.Show()
+                r.lb백업폴더.Text = config.XDIR & "BACK\"
+                r.bt복구.PerformClick()
+
+                Assert.True(r.IsDisposed)
+                Assert.Equal("백업한 자료", File.ReadAllText(data))
+                Assert.True(config.x종료)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' A backup made with a password is restored only with that password: a wrong one stops before
     ''' any data file is touched.
     ''' </summary>
     <Fact>
     Public Sub Backup_WithPassword_RestoresOnlyWithThatPassword()
         Dim data As String = config.XDIR & "암호장부.dr"
-        Dim ini As String = Path.Combine(Application.StartupPath, "lormelia.ini")
-        Dim madeIni As Boolean = Not File.Exists(ini)
-        Dim settings As Dr_ini = config.ini
-        File.WriteAllText(data, "암호로 지킨 자료")
-        If madeIni Then File.WriteAllText(ini, "[x]")
-        Application.AddMessageFilter(Me)
-        answers("백업확인") = DialogResult.Yes
-        answers("복구진행") = DialogResult.Yes
-        Try
-            Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
-            b.is긴급복구 = True
-            b.Show()
-            b.lb백업폴더.Text = config.XDIR & "BACK암호\"
-            b.ck압축패스워드입력.Checked = True
-            b.tb암호.Text = "1234" : b.tb암호확인.Text = "1234"
-            b.bt백업.PerformClick()
-            b.Close()
+        WithBackupRun(data, "암호로 지킨 자료",
+            Sub()
+                Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
+                b.is긴급복구 = True
+                b.Show()
+                b.lb백업폴더.Text = config.XDIR & "BACK암호\"
+                b.ck압축패스워드입력.Checked = True
+                b.tb암호.Text = "1234" : b.tb암호확인.Text = "1234"
+                b.bt백업.PerformClick()
+                b.Close()
 
-            File.WriteAllText(data, "바뀐 자료")
-            Dim r As New Backup("자료백업", False, False)
-            r.is긴급복구 = True
-            r.Show()
-            r.lb백업폴더.Text = config.XDIR & "BACK암호\"
-            r.ck압축패스워드입력.Checked = True
-            r.tb암호.Text = "9999" : r.tb암호확인.Text = "9999"
-            r.bt복구.PerformClick()
-            Assert.Equal("바뀐 자료", File.ReadAllText(data))
-            Assert.Contains(ProgramStart.Messages, Function(m) m.Contains("파일복구에 실패하였습니다"))
+                File.WriteAllText(data, "바뀐 자료")
+                Dim r As New Backup("자료백업", False, False)
+                r.is긴급복구 = True
+                r.Show()
+                r.lb백업폴더.Text = config.XDIR & "BACK암호\"
+                r.ck압축패스워드입력.Checked = True
+                r.tb암호.Text = "9999" : r.tb암호확인.Text = "9999"
+                r.bt복구.PerformClick()
+                Assert.Equal("바뀐 자료", File.ReadAllText(data))
+                Assert.Contains(ProgramStart.Messages, Function(m) m.Contains("파일복구에 실패하였습니다"))
 
-            r.tb암호.Text = "1234" : r.tb암호확인.Text = "1234"
-            r.bt복구.PerformClick()
-            Assert.Equal("암호로 지킨 자료", File.ReadAllText(data))
-        Finally
-            Application.RemoveMessageFilter(Me)
-            config.x종료 = False
-            config.ini = settings
-            If madeIni Then File.Delete(ini)
-            File.Delete(Path.Combine(Application.StartupPath, "DRCONN.ini"))
-            If Directory.Exists(Path.Combine(Application.StartupPath, "mdbdir")) Then Directory.Delete(Path.Combine(Application.StartupPath, "mdbdir"), True)
-        End Try
+                r.tb암호.Text = "1234" : r.tb암호확인.Text = "1234"
+                r.bt복구.PerformClick()
+                Assert.Equal("암호로 지킨 자료", File.ReadAllText(data))
+            End Sub)
     End Sub
 
     ''' <summary>
