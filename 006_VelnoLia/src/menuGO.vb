@@ -30,6 +30,7 @@ Module menuGO
 
             Case "FileMan" : Return New FileMan()   '파일매니져
             Case "Ver" : Return New Ver()   '버젼history
+            Case "XMEMO" : Return New XMEMO()
             Case "PaperInput" : Return New PaperInput() '프리플로그인
 
             Case "TIOSHEET" : Return New TIOSHEET(P1)
@@ -335,8 +336,8 @@ Module menuGO
                         fm中계.url = UtilWebService.url_Help(1739)
                         fm中계.Show()
                     Case 4 : F독립폼관리(New InterNet)
-                    Case 5 : F폼실행("GITA", cMenu)
-                    Case 6 : F폼실행("VER", cMenu)
+                    Case 5 : F폼실행("GitaForm", cMenu)
+                    Case 6 : F폼실행("Ver", cMenu)
                     Case 7
                         If config.is호스트OK = False Then
                             MsgBox("오류가 발생합니다.  만약 이문제를 직접 처리할 수 없다면." & vbCrLf _
