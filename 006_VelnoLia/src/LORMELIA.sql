@@ -4,3 +4,5 @@ CREATE TABLE MMYY (AUTOKEY int IDENTITY(1,1) NOT NULL PRIMARY KEY,MOYY nvarchar(
 CREATE TABLE 기장처리계정명칭 (AUTOKEY int IDENTITY(1,1) NOT NULL PRIMARY KEY,계정코드 nvarchar(22),계정명칭 nvarchar(30),계정인덱스 int)
 CREATE TABLE 작업로그 (AUTOKEY int IDENTITY(1,1) NOT NULL PRIMARY KEY,정보 nvarchar(255),항번 int,테이블 int,날자 nvarchar(8),포인터 int,DB int,길이 int,User nvarchar(255),당초금액 decimal(18,2),변경금액 decimal(18,2),당초수량 decimal(18,2),변경수량 decimal(18,2),다른룸번호 int,다른항목코드 int,다른금액 decimal(18,2),권한 nvarchar(255),IP int,비고2 memo,구분 int)
 CREATE TABLE 회사설정자료 (구분명 nvarchar(50) NOT NULL PRIMARY KEY,비고 memo)
+CREATE TABLE t_homebbs (bc_phone nvarchar(50))
+CREATE TABLE t_staff (sf_delcase nvarchar(50),sf_id nvarchar(50),logdate nvarchar(50),sf_time nvarchar(50),sf_display int,bc_phone nvarchar(50))
