@@ -1,3 +1,4 @@
+Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 Partial Public Class BARCODE
     Inherits System.Windows.Forms.Form
     ''' <summary>
@@ -5,10 +6,10 @@ Partial Public Class BARCODE
     ''' holds the stored copy, and ars holds five 13-character entries rebuilt from the
     ''' print-options string.
     ''' </summary>
-    Private aqz, ara, arb, arc, ard, arf As String, arh() As Integer, ari() As Integer, ars() As String
-    Private art, aru As String, asc As Integer, asd() As String, ase() As String, asf() As String
-    Private asj, ask, asl As String
-    Private aso As C지점고정
+    Private aqz As String = HiddenRuntime.eaFkVdCf4("BARCODE.aqz"), ara As String = HiddenRuntime.eaFkVdCf4("BARCODE.ara"), arb, arc As String, ard, arf As String, arh() As Integer, ari() As Integer, ars(4) As String
+    Private art, aru As String, asc As Integer, asd() As String = {HiddenRuntime.eaFkVdCf4("BARCODE.asd(0)"), HiddenRuntime.eaFkVdCf4("BARCODE.asd(1)"), HiddenRuntime.eaFkVdCf4("BARCODE.asd(2)"), HiddenRuntime.eaFkVdCf4("BARCODE.asd(3)"), HiddenRuntime.eaFkVdCf4("BARCODE.asd(4)"), HiddenRuntime.eaFkVdCf4("BARCODE.asd(5)")}, ase() As String = {HiddenRuntime.eaFkVdCf4("BARCODE.ase(0)"), HiddenRuntime.eaFkVdCf4("BARCODE.ase(1)"), HiddenRuntime.eaFkVdCf4("BARCODE.ase(2)")}, asf() As String = {HiddenRuntime.eaFkVdCf4("BARCODE.asf(0)"), HiddenRuntime.eaFkVdCf4("BARCODE.asf(1)"), HiddenRuntime.eaFkVdCf4("BARCODE.asf(2)")}
+    Private asj As String = HiddenRuntime.eaFkVdCf4("BARCODE.asj"), ask As String = HiddenRuntime.eaFkVdCf4("BARCODE.ask"), asl As String
+    Private aso As New C지점고정
 
     ''' <summary>
     ''' Each spread control on the form is passed to releaseObject once the form has closed.
@@ -57,9 +58,9 @@ Partial Public Class BARCODE
         If asl <> aa Then cfg(asj, aa)
 
         ' Column widths of the main grid and the trade grid are saved under their own keys, using
-        ' the width arrays ari and arh.
-        F폭저장(fpS, arf, ari)
-        F폭저장(Fp거래S, ard, arh)
+        ' the width arrays F폭디자인 filled in asu.
+        F폭저장(fpS, 주폭키, 주폭목록)
+        F폭저장(Fp거래S, 거래폭키, 거래폭목록)
     End Sub
     Private Sub ass()
         ' An empty stored value falls back to the default aqz, so SUBS below always reads from a

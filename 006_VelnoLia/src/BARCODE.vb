@@ -5,12 +5,13 @@ Imports dz1
 Partial Public Class BARCODE
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Callers add item codes and quantities to the two lists right after New.
+    ''' Callers add item codes and quantities, or outside-made output rows, to the lists right after New.
     ''' </summary>
     Public Sub New()
         InitializeComponent()
         al품목코드기억 = New ArrayList
         al품목수량기억 = New ArrayList
+        al출력사항외부제작 = New ArrayList
     End Sub
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.

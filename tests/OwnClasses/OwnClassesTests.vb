@@ -16,6 +16,19 @@ Public Class OwnClassesTests
         Return CType(f.Controls.Find(name, True).Single, T)
     End Function
 
+    ''' <summary>Shows f modally as the POS code does and, once it is up and no message box is over it, runs act and presses key on it.</summary>
+    Private Shared Function AnswerDialog(ByVal f As Form, ByVal key As Keys, Optional ByVal act As Action = Nothing) As DialogResult
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Application.OpenForms.Cast(Of Form).Any(Function(o) o.GetType.Name = "MessageBoxForm") Then Return
+                               t.Stop()
+                               If act IsNot Nothing Then act()
+                               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {New KeyEventArgs(key)})
+                           End Sub
+        t.Start()
+        Return f.ShowDialog()
+    End Function
+
     Private Shared Function Press(ByVal box As Control, ByVal c As Char) As Boolean
         Dim e As New KeyPressEventArgs(c)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, New Object() {e})
@@ -39,6 +52,27 @@ Public Class OwnClassesTests
             Assert.Equal("32,000", Find(Of Label)(fm, "lblTotGum").Text)
             Assert.Equal("0", Find(Of TextBox)(fm, "tb100").Text)
             fm.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The POS dialogs as their callers show them (ShowDialog): the exit question of
+    ''' fmDalteVelMain.ExitProgram answers OK to Enter; the day closing of fmMenu's 마감 button
+    ''' totals the counted cash and closes on Escape.
+    ''' </summary>
+    <Fact>
+    Public Sub POS_종료확인과_마감현금계산()
+        Using ask As New fmAskExit
+            Assert.Equal(DialogResult.OK, AnswerDialog(ask, Keys.Enter))
+        End Using
+        modCommon.SetInfo = New clsSetInfo
+        Using f As New fmMagam
+            AnswerDialog(f, Keys.Escape, Sub()
+                                             Find(Of TextBox)(f, "tb50000").Text = "1"
+                                             Find(Of TextBox)(f, "tb100").Text = "4"
+                                         End Sub)
+            Assert.False(f.Visible)
+            Assert.Equal("50,400", Find(Of Label)(f, "lblCashGum").Text)
         End Using
     End Sub
 
