@@ -105,9 +105,9 @@ Inherits System.Windows.Forms.Form
         Dim db As DataTable
         If sqlPOS = "" Then
             ' If the newest 일자 exceeds the configured value, that date is stored and the user is
-            ' asked whether to run the expanded pass. Yes sets bb.
+            ' asked whether to run the expanded pass. Yes sets bb. An empty book has no newest 일자.
             da = New System.Data.OleDb.OleDbDataAdapter("SELECT MAX(일자) FROM 계산서대장", k) : db = New DataTable : da.Fill(db)
-            If db.Rows.Count > 0 Then
+            If db.Rows.Count > 0 AndAlso Not IsDBNull(db.Rows(0).Item(0)) Then
                 If db.Rows(0).Item(0) > xxx Then
                     cfg("xxx전자계산서SYNC날짜", db.Rows(0).Item(0))
                     If MsgBox("(수행[yes]) 전자신고예정건까지 확장수행하시겠습니까 ?", MsgBoxStyle.YesNo, "신규계산서는 " & db.Rows(0).Item(0)) = MsgBoxResult.Yes Then bb = True

@@ -49,15 +49,16 @@ Public Class clsDb
     Protected Friend Sub New()
 
         Cf.aywu()
-        If config.XDB = "MDB" Then
-            mXdb = SetInfo.Xdb
+        ' The settings name the Access database "Access" (clsSetInfo.eDatabase), which Connect knows as "MDB".
+        If config.XDB <> clsSetInfo.eDatabase.Access Then
+            mXdb = "SQL"
             mXdbSource = SetInfo.XdbSource
             mXdbId = SetInfo.XdbId
             mXdbDataBas = SetInfo.XdbDataBas
             mXdbpass = SetInfo.Xdbpass
 
         Else
-            mXdb = SetInfo.Xdb
+            mXdb = "MDB"
             mXdbDir = SetInfo.XdbDir
             mXdbFileName = SetInfo.XdbFileName
 
@@ -281,7 +282,7 @@ Public Class clsDb
 
         If cf.AAuu Then Exit Function
 
-        SelectData(SelectQryStr)
+        If Not SelectData(SelectQryStr) Then Return False
 
         If db.Rows.Count > 1 Then
             Dim list As New fmList

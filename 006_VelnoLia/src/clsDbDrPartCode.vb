@@ -40,9 +40,9 @@ Public Class clsDbDrPartCode
             Case clsSetInfo.eHowSearchPartCode.FindPartCode
                 If SearchStr = "" Then SearchStr = "%"
 
-                strWhere = vbCrLf & " ( A.PARTCODE = '" & Replace(SearchStr, "'", "''") & "'"
+                strWhere = vbCrLf & " WHERE ( A.PARTCODE = '" & Replace(SearchStr, "'", "''") & "')"
             Case clsSetInfo.eHowSearchPartCode.FindPartName
-                strWhere = vbCrLf & " ( A.PARTNAME like '%" & Replace(SearchStr, "'", "''") & "%'  ) "
+                strWhere = vbCrLf & " WHERE ( A.PARTNAME like '%" & Replace(SearchStr, "'", "''") & "%'  ) "
 
         End Select
 

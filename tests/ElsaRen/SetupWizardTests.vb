@@ -6,7 +6,7 @@ Imports System.Reflection
 ''' <summary>
 ''' The setup wizard (ElsaRen) as its user runs it: its pages stepped through their own buttons and
 ''' handlers, the install step, the key-lock steps (the device stand-in refuses) and the help windows.
-''' Message boxes are answered the way a user would (Yes, else OK) and recorded.
+''' Message boxes are answered the way a user would (Yes to its questions, OK to end it) and recorded.
 ''' </summary>
 Public Class SetupWizardTests
     Implements IDisposable
@@ -17,47 +17,31 @@ Public Class SetupWizardTests
         "JIMOK", "sqGEJONG", "sqCFGSV", "ITSUB", "ITSUB2", "SAPAY2", "ACC05", "SA05", "MISU05", "IL05", "SILSA", "IT05", "IT05001", "ITN05",
         "CID", "SCHEDULE", "VATITEM", "CARD", "BANK", "ITSUB3"}
 
-    Private ReadOnly 메시지 As New List(Of String)
-    Private ReadOnly 본창 As New List(Of String)
+    ' The wizard's boxes by caption: its questions, the one on the business number the test types, and the end of the setup.
+    Private Shared ReadOnly 대답 As New Dictionary(Of String, DialogResult) From {
+        {"경영박사 설치 프로그램", DialogResult.Yes}, {"123-45-67891", DialogResult.Yes}, {"경영박사 설치 프로그램 종료", DialogResult.OK}}
+    Private ReadOnly 처음 As Integer = ProgramStart.Messages.Count
     Private ReadOnly 폴더 As String = Path.Combine(Path.GetTempPath(), "elsaren_" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
 
+    Public Sub New()
+        For Each a In 대답
+            ProgramStart.Answers(a.Key) = a.Value
+        Next
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each a In 대답
+            ProgramStart.Answers.Remove(a.Key)
+        Next
         If Directory.Exists(폴더) Then Directory.Delete(폴더, True)
     End Sub
 
-    ''' <summary>
-    ''' Runs a user's action while a timer on this thread answers each message box of this thread (Yes where
-    ''' it asks, else OK) and closes each window of the given types once no message box is left over it,
-    ''' noting which of its controls are off.
-    ''' </summary>
-    Private Sub 대답하며(ByVal 동작 As Action, ByVal ParamArray 닫을창() As Type)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick,
-            Sub()
-                Dim forms = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Tag Is Nothing AndAlso Not f.InvokeRequired).ToList
-                For Each f In forms.Where(Function(x) x.GetType.Name = "MessageBoxForm")
-                    f.Tag = "answered"
-                    Dim ty = f.GetType
-                    메시지.Add(f.Text & ": " & CStr(ty.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                    Dim b As MessageBoxButtons = ty.GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                    Dim click As String = If(b = MessageBoxButtons.YesNo OrElse b = MessageBoxButtons.YesNoCancel, "YesClick", "OkClick")
-                    ty.GetMethod(click, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f, EventArgs.Empty})
-                Next
-                If forms.Any(Function(x) x.GetType.Name = "MessageBoxForm") Then Return
-                For Each f In forms.Where(Function(x) 닫을창.Contains(x.GetType))
-                    f.Tag = "closed"
-                    본창.Add(f.GetType.Name & ": " & String.Join(", ", f.Controls.Cast(Of Control).Where(Function(c) Not c.Enabled).Select(Function(c) c.Name & " off")))
-                    f.Close()
-                Next
-            End Sub
-        t.Start()
-        Try
-            동작()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-    End Sub
+    ''' <summary>The message boxes shown since the test began (caption: text).</summary>
+    Private ReadOnly Property 메시지 As List(Of String)
+        Get
+            Return ProgramStart.Messages.Skip(처음).ToList
+        End Get
+    End Property
 
     ''' <summary> Opens the wizard on its first page and hands it and its Next button to the test; closes it after. </summary>
     Private Sub 마법사로(ByVal 단계 As Action(Of ElsaRen.SetupWizard, Button))
@@ -69,7 +53,7 @@ Public Class SetupWizardTests
             단계(w, btNext)
         Finally
             w.lb설치폴더.Text = 폴더
-            대답하며(AddressOf w.Close)
+            w.Close()
             w.Dispose()
         End Try
     End Sub
@@ -121,7 +105,7 @@ Public Class SetupWizardTests
                 ' The folder the user picks with "설치자료위치변경" (the C:\DrNet\ default is no folder here).
                 w.lb설치폴더.Text = 폴더
                 w.lbMDB폴더.Text = 폴더
-                대답하며(AddressOf btNext.PerformClick)
+                btNext.PerformClick()
                 Assert.Equal(9, w.WizardControl1.SelectedPageIndex)
                 Assert.Single(메시지)
                 Assert.EndsWith("LormeLia.zip없습니다", 메시지(0))
@@ -166,7 +150,7 @@ Public Class SetupWizardTests
                 w.tb사업번호2.Text = "45"
                 w.tb사업번호3.Text = "67891"
                 w.tb상호.Text = "시험상사"
-                대답하며(AddressOf btNext.PerformClick)
+                btNext.PerformClick()
                 Assert.Equal(2, w.WizardControl1.SelectedPageIndex)
                 Assert.Equal(2, 메시지.Count)
                 Assert.Equal("123-45-67891: 위 사업자번호(휴대폰)로 경영박사를 사용 및 등록할까요?", 메시지(0))
@@ -185,10 +169,10 @@ Public Class SetupWizardTests
                 w.btn경영박사설치.PerformClick()
                 w.rd동의함.Checked = True
                 btNext.PerformClick()
-                대답하며(Sub() w.llb키락전환.GetType.GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.llb키락전환, New Object() {New LinkLabelLinkClickedEventArgs(w.llb키락전환.Links(0))}))
+                w.llb키락전환.GetType.GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.llb키락전환, New Object() {New LinkLabelLinkClickedEventArgs(w.llb키락전환.Links(0))})
                 Assert.Equal(4, w.WizardControl1.SelectedPageIndex)
                 w.rd2007.Checked = True
-                대답하며(AddressOf btNext.PerformClick)
+                btNext.PerformClick()
                 Assert.Equal(4, w.WizardControl1.SelectedPageIndex)
                 Assert.Equal(2, 메시지.Count)
                 Assert.StartsWith("경영박사 설치 프로그램 - 인식불가: ", 메시지(1))
@@ -205,7 +189,13 @@ Public Class SetupWizardTests
         마법사로(
             Sub(w, btNext)
                 Dim btHelp As Button = w.WizardControl1.Controls.OfType(Of Button).First(Function(b) b.Text = w.WizardControl1.HelpText)
-                대답하며(AddressOf btHelp.PerformClick, GetType(ElsaRen.HelpInstall))
+                ' The window closes once no message box is left over it, noting which of its controls are off.
+                Dim 본창 As New List(Of String)
+                ProgramStart.Answering(Function(f) TypeOf f Is ElsaRen.HelpInstall AndAlso f.Visible,
+                                       Sub(f)
+                                           본창.Add(f.GetType.Name & ": " & String.Join(", ", f.Controls.Cast(Of Control).Where(Function(c) Not c.Enabled).Select(Function(c) c.Name & " off")))
+                                           f.Close()
+                                       End Sub, AddressOf btHelp.PerformClick)
                 Assert.Single(메시지)
                 Assert.Single(본창)
                 Assert.StartsWith("HelpInstall: ", 본창(0))

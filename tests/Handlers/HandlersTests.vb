@@ -149,7 +149,7 @@ Public Class HandlersTests
     ''' Choosing a correction reason in the invoice grid turns the correction controls on for a reason
     ''' and off for none; entering a cell starts editing.
     ''' </summary>
-    <Fact(Skip:="XVAT Load reads its list from the table 계산서대장, which no part of the program creates; the failing Load makes Mono close every open form of the run (Application.Exit).")>
+    <Fact>
     Public Sub XVAT_수정사유_선택과_셀진입()
         Dim f As XVAT = CType(menuGO.F폼객체("XVAT", 3), XVAT)
         f.Show()

@@ -22,16 +22,6 @@ Public Class MainMenuTests
     End Sub
 
     ''' <summary>
-    ''' What the screens' own event handlers throw meanwhile: without a handler Mono's WinForms answers
-    ''' such an exception with Application.Exit, which would close every window of the test run.
-    ''' </summary>
-    Private ReadOnly thrown As New List(Of String)
-
-    Private Sub Record(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
-        thrown.Add(e.Exception.GetType().Name & ": " & e.Exception.Message)
-    End Sub
-
-    ''' <summary>
     ''' Runs a menu step as a user logged in with the given permission string (what LOGO2015.F확인 reads
     ''' from SYSADMIN.PASSLEVEL; "1" grants a position) and returns the windows it opened, closing them after.
     ''' </summary>
@@ -42,12 +32,11 @@ Public Class MainMenuTests
         config.xID = "MENU"
         config.xPassLevel = If(passLevel, New String("1"c, 400))
         util.cfg("FORM", 1)
-        AddHandler Application.ThreadException, AddressOf Record
         Try
             Try
                 menuStep()
             Catch ex As Exception
-                thrown.Add(ex.GetType().Name & ": " & ex.Message)
+                ProgramStart.Thrown.Add(ex.GetType().Name & ": " & ex.Message)
             End Try
             Application.DoEvents()
             Dim windows = Application.OpenForms.Cast(Of Form).Where(Function(f) Not before.Contains(f) AndAlso f.GetType().Name <> "MessageBoxForm").ToList
@@ -57,7 +46,6 @@ Public Class MainMenuTests
             Application.DoEvents()
             Return windows.Select(Function(f) f.GetType().Name).ToList
         Finally
-            RemoveHandler Application.ThreadException, AddressOf Record
             util.cfg("FORM", layout)
             config.xID = id
             config.xPassLevel = level
@@ -110,15 +98,15 @@ Public Class MainMenuTests
         "CaptureScreen", "Ver", "PaperInput", "XVAT", "GURMULTI", "LOCAL", "SA_ITEM", "MISUBUL", "ItemBeltevex", "BelteVex6", "DEPART", "CHOGE",
         "ILGEPYO", "WOLGE", "WOLGEYY", "HABGE", "Jasan", "SASIL", "PAYROLL", "SAWON", "SERIAL", "frmDM", "SILSA", "IWOLJEGO", "SOYO", "GURMAN2", "GANPON",
         "XORDER", "ILMAGAM", "GURMOVE", "ITEMMOVE", "frm자료초기화", "frmEDI", "GANGIWOL", "ItemPriceBatchChange", "IWOL_DANGA", "ItemMerge",
-        "PartChange", "frm단가처리법", "POST", "GitaSuper", "LogInPc", "Jun_History"}
+        "PartChange", "frm단가처리법", "POST", "GitaSuper", "LogInPc", "Jun_History", "frmMisu"}
 
     <Fact>
     Public Sub 오늘_열리는_화면은_계속_열린다()
         Dim failed As New List(Of String)
         For Each name In OpeningScreens
+            ProgramStart.Thrown.Clear()
             Dim windows As List(Of String) = Opened(Sub() menuGO.F폼실행(name, name))
-            If Not windows.Any(Function(w) w.ToUpper = name.ToUpper) Then failed.Add(name & " " & String.Join("; ", thrown))
-            thrown.Clear()
+            If Not windows.Any(Function(w) w.ToUpper = name.ToUpper) Then failed.Add(name & " " & String.Join("; ", ProgramStart.Thrown))
         Next
         Assert.Empty(failed)
     End Sub

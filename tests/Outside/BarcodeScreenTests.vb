@@ -13,28 +13,15 @@ Public Class BarcodeScreenTests
 
     <Fact>
     Public Sub 바코드화면의_테스트창이_입력한_코드의_바코드를_그린다()
-        Dim thrown As New List(Of String)
-        Dim record As Threading.ThreadExceptionEventHandler = Sub(s, e) thrown.Add(e.Exception.ToString)
+        Dim thrown As List(Of String) = ProgramStart.Thrown
+        thrown.Clear()
         Dim id As String = config.xID, level As String = config.xPassLevel, site As String = config.xJIGWON
         Dim layout As Decimal = util.cfg숫자("FORM")
         Dim drawn As Bitmap = Nothing
-        ' The test window is modal: once it shows, the code goes into its text box and its button draws it.
-        Dim tick As New Timer With {.Interval = 200}
-        AddHandler tick.Tick, Sub()
-                                  Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "Test_Bar129")
-                                  If w Is Nothing Then Return
-                                  tick.Stop()
-                                  w.Controls("tb내용").Text = "A1234"
-                                  CType(w.Controls("bt생성"), Button).PerformClick()
-                                  Dim pb As PictureBox = w.Controls("pb바코드")
-                                  If pb.Image IsNot Nothing Then drawn = New Bitmap(pb.Image)
-                                  w.Close()
-                              End Sub
         config.xID = "MENU"
         config.xPassLevel = New String("1"c, 400)
         config.xJIGWON = "ixnefen"
         util.cfg("FORM", 1)
-        AddHandler Application.ThreadException, record
         Dim screen As Form = Nothing
         Try
             menuGO.F폼실행("BARCODE", "")
@@ -44,8 +31,15 @@ Public Class BarcodeScreenTests
             Assert.True(thrown.Count = 0, String.Join(vbLf, thrown))
             Dim test39 As Button = screen.Controls.Find("btcode39테스트", True).Single
             CType(test39.Parent.Parent, TabControl).SelectedTab = CType(test39.Parent, TabPage)
-            tick.Start()
-            test39.PerformClick()
+            ' The test window is modal: once it shows, the code goes into its text box and its button draws it.
+            ProgramStart.Answering(Function(f) f.Name = "Test_Bar129",
+                                   Sub(w)
+                                       w.Controls("tb내용").Text = "A1234"
+                                       CType(w.Controls("bt생성"), Button).PerformClick()
+                                       Dim pb As PictureBox = w.Controls("pb바코드")
+                                       If pb.Image IsNot Nothing Then drawn = New Bitmap(pb.Image)
+                                       w.Close()
+                                   End Sub, AddressOf test39.PerformClick)
             Assert.True(drawn IsNot Nothing, String.Join(vbLf, thrown))
             Dim reader As New ZXing.BarcodeReader
             reader.Options.PossibleFormats = {ZXing.BarcodeFormat.CODE_39}
@@ -55,8 +49,6 @@ Public Class BarcodeScreenTests
             screen = Nothing
             Assert.True(thrown.Count = 0, String.Join(vbLf, thrown))
         Finally
-            tick.Stop()
-            RemoveHandler Application.ThreadException, record
             If screen IsNot Nothing Then screen.Close()
             util.cfg("FORM", layout)
             config.xID = id

@@ -7,7 +7,6 @@ Imports VelnoLia
 ''' workbook that opens again; the screens of the telecom and browser stand-ins open and see no device.
 ''' </summary>
 Public Class OutsideScreenTests
-    Implements IMessageFilter
 
     Public Sub New()
         ProgramStart.BehindLicenceCheck()
@@ -15,22 +14,6 @@ Public Class OutsideScreenTests
         ' The database folder that GetDBconfig reads from the settings of a local install.
         If util.cfgRead("DBDIR", "", "") = "" Then util.cfg("DBDIR", config.XDIR)
     End Sub
-
-    ''' <summary>
-    ''' The answers a user gives to the program's questions. ProgramStart closes every box (which
-    ''' answers Cancel) through the message queue; this filter sees that message before it runs.
-    ''' </summary>
-    Private ReadOnly answers As New Dictionary(Of String, DialogResult)
-    Private ReadOnly answered As New HashSet(Of Form)
-
-    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated AndAlso answers.ContainsKey(f.Text) AndAlso answered.Add(f) Then
-                f.DialogResult = answers(f.Text)
-            End If
-        Next
-        Return False
-    End Function
 
     ''' <summary>
     ''' Runs a backup test on a data file holding the given text, with the settings file restore checks for and the
@@ -42,13 +25,13 @@ Public Class OutsideScreenTests
         Dim settings As Dr_ini = config.ini
         File.WriteAllText(data, text)
         If madeIni Then File.WriteAllText(ini, "[x]")
-        Application.AddMessageFilter(Me)
-        answers("백업확인") = DialogResult.Yes
-        answers("복구진행") = DialogResult.Yes
+        ProgramStart.Answers("백업확인") = DialogResult.Yes
+        ProgramStart.Answers("복구진행") = DialogResult.Yes
         Try
             body()
         Finally
-            Application.RemoveMessageFilter(Me)
+            ProgramStart.Answers.Remove("백업확인")
+            ProgramStart.Answers.Remove("복구진행")
             config.x종료 = False
             config.ini = settings
             If madeIni Then File.Delete(ini)
@@ -154,8 +137,10 @@ Public Class OutsideScreenTests
         Dim again As Microsoft.Office.Interop.Excel.Workbook = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(book)
         Assert.Equal("견적서", again.Worksheets(1).Range("A1").Value)
         again.Close()
-        Using f As New FileStream(book, FileMode.Open, FileAccess.Read), wb As New ClosedXML.Excel.XLWorkbook(f)
-            Dim read As ZXing.Result = New ZXing.BarcodeReader().Decode(New Bitmap(wb.Worksheet(1).Pictures.Single().ImageStream))
+        Using f As New FileStream(book, FileMode.Open, FileAccess.Read)
+            Dim sheet As NPOI.XSSF.UserModel.XSSFSheet = New NPOI.XSSF.UserModel.XSSFWorkbook(f).GetSheetAt(0)
+            Dim picture As NPOI.XSSF.UserModel.XSSFPicture = sheet.GetDrawingPatriarch().GetShapes().OfType(Of NPOI.XSSF.UserModel.XSSFPicture).Single()
+            Dim read As ZXing.Result = New ZXing.BarcodeReader().Decode(New Bitmap(New MemoryStream(picture.PictureData.Data)))
             Assert.Equal("20240305-00012", read.Text)
         End Using
     End Sub

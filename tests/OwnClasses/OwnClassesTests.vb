@@ -18,15 +18,13 @@ Public Class OwnClassesTests
 
     ''' <summary>Shows f modally as the POS code does and, once it is up and no message box is over it, runs act and presses key on it.</summary>
     Private Shared Function AnswerDialog(ByVal f As Form, ByVal key As Keys, Optional ByVal act As Action = Nothing) As DialogResult
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               If Application.OpenForms.Cast(Of Form).Any(Function(o) o.GetType.Name = "MessageBoxForm") Then Return
-                               t.Stop()
-                               If act IsNot Nothing Then act()
-                               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {New KeyEventArgs(key)})
-                           End Sub
-        t.Start()
-        Return f.ShowDialog()
+        Dim result As DialogResult
+        ProgramStart.Answering(Function(o) o Is f,
+                               Sub()
+                                   If act IsNot Nothing Then act()
+                                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {New KeyEventArgs(key)})
+                               End Sub, Sub() result = f.ShowDialog())
+        Return result
     End Function
 
     Private Shared Function Press(ByVal box As Control, ByVal c As Char) As Boolean

@@ -22,20 +22,26 @@ Friend Module ProgramStart
     Private ReadOnly startLock As New Object
 
     ''' <summary>
-    ''' The message boxes the program shows while a test runs (caption: text), each closed as soon as it is seen, so a
+    ''' The message boxes the program shows while a test runs (caption: text), each answered as soon as it is seen, so a
     ''' test reads what the program said instead of waiting for a user.
     ''' </summary>
     Friend ReadOnly Messages As New List(Of String)
+    ''' <summary>The button a test presses in a message box, by the box's caption; any other box is closed (Cancel).</summary>
+    Friend ReadOnly Answers As New Dictionary(Of String, DialogResult)
+    ''' <summary>
+    ''' What the screens' own event handlers throw (type: message), from the start on: without a handler Mono's
+    ''' WinForms answers such an exception with a dialog or Application.Exit, either of which stops the test run.
+    ''' </summary>
+    Friend ReadOnly Thrown As New List(Of String)
     Private ReadOnly seen As New HashSet(Of Form)
-    Private ReadOnly answer As New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 200, 200)
+    Private ReadOnly answer As New Threading.Timer(AddressOf AnswerMessageBoxes, Nothing, 50, 50)
 
-    Private Sub CloseMessageBoxes(ByVal state As Object)
+    Private Sub AnswerMessageBoxes(ByVal state As Object)
         If Not Threading.Monitor.TryEnter(seen) Then Return
         Try
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                ' A box another test answers (it tags it) is left to that test; the rest are recorded when first seen
-                ' and closed from the next tick on, again on every tick until gone.
-                If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated AndAlso f.Tag Is Nothing Then
+                ' Recorded when first seen and answered on its own thread from the next tick on, again on every tick until gone.
+                If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated Then
                     If seen.Add(f) Then
                         Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                         SyncLock Messages
@@ -43,12 +49,38 @@ Friend Module ProgramStart
                         End SyncLock
                         Console.WriteLine("message box " & f.Text & ": " & CStr(text))
                     Else
-                        f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                        f.BeginInvoke(New MethodInvoker(Sub()
+                                                            Dim button As DialogResult
+                                                            If Answers.TryGetValue(f.Text, button) Then f.DialogResult = button Else f.Close()
+                                                        End Sub))
                     End If
                 End If
             Next
+        Catch ex As InvalidOperationException
+            ' The list of windows changed while it was copied: the next tick looks again.
         Finally
             Threading.Monitor.Exit(seen)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs a test's step while a timer on the test's thread waits for a window that fits (one the step opens, often
+    ''' modal); once it is open and no message box is over it, user does on it what the user does there.
+    ''' </summary>
+    Friend Sub Answering(ByVal fits As Func(Of Form, Boolean), ByVal user As Action(Of Form), ByVal [step] As Action)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim open = Application.OpenForms.Cast(Of Form).ToList
+                               Dim f As Form = open.FirstOrDefault(fits)
+                               If f Is Nothing OrElse open.Any(Function(o) o.GetType.Name = "MessageBoxForm") Then Return
+                               t.Stop()
+                               user(f)
+                           End Sub
+        t.Start()
+        Try
+            [step]()
+        Finally
+            t.Dispose()
         End Try
     End Sub
 
@@ -95,6 +127,7 @@ Friend Module ProgramStart
             Next
         End Using
 
+        AddHandler Application.ThreadException, Sub(sender, e) Thrown.Add(e.Exception.GetType().Name & ": " & e.Exception.Message)
         config.ini = New Dr_ini(config.XDIR & "dr200.ini")
         config.ini.F공통처리초기화읽기("", False)
         LoadCfg(True)

@@ -1,0 +1,117 @@
+Imports System.Data.OleDb
+Imports VelnoLia
+
+''' <summary>
+''' The POS window of issue 6 that reads the POS database through clsDb (fmVatWrite) and the merchant's call log
+''' ValraTraDAM. The POS database is the one its settings name: the kind config.XDB ("Access") and the file
+''' SetInfo.XdbDir, the setting "Dir" (the MDB file fmSetUp shows); here that is the program's own database.
+''' </summary>
+Public Class PosScreenTests
+
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+        util.cfg("Dir", config.XDIR & "LORMELIA.MDB")
+        modCommon.SetInfo = New clsSetInfo
+    End Sub
+
+    ''' <summary>Shows f as its caller would (not modal: the test goes on), runs body on it, and closes it.</summary>
+    Private Function Shown(Of T As Form)(ByVal f As T, ByVal body As Action(Of T)) As List(Of String)
+        Dim n As Integer = ProgramStart.Messages.Count
+        ProgramStart.Thrown.Clear()
+        Try
+            f.Show()
+            Application.DoEvents()
+            body(f)
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+        Assert.Empty(ProgramStart.Thrown)
+        Threading.Thread.Sleep(300)
+        SyncLock ProgramStart.Messages
+            Return ProgramStart.Messages.Skip(n).ToList
+        End SyncLock
+    End Function
+
+    Private Shared Function Execute(ByVal sql As String, ParamArray values() As Object) As Integer
+        Using conn As New OleDbConnection(ProgramStart.Database)
+            conn.Open()
+            Dim cmd As OleDbCommand = conn.CreateCommand
+            cmd.CommandText = sql
+            For Each v In values
+                cmd.Parameters.AddWithValue("?", v)
+            Next
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "SELECT @@IDENTITY"
+            cmd.Parameters.Clear()
+            Return CInt(cmd.ExecuteScalar)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The invoice item-name window of the POS payment (clsPanme, 거래명세서세금계산서): its note is the POS
+    ''' staff member's name from SR_Sawon (SetInfo.PosName through clsDbDrSawon), and OK keeps the choices in SetInfo.
+    ''' </summary>
+    <Fact>
+    Public Sub 세금계산서_품목명창이_POS담당자를_읽고_선택을_남긴다()
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
+        Try
+            SetInfo.SawonCode = Execute("INSERT INTO SR_Sawon (Name, ToDrName) VALUES (?, ?)", "김", "김약사")
+            Dim said = Shown(New fmVatWrite, Sub(f)
+                                                 Assert.Equal("김약사원장", f.tbVatBigo.Text)
+                                                 f.tbVatItemName.Text = "조제약"
+                                                 f.rbBlank.Checked = True
+                                                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.btOk, {EventArgs.Empty})
+                                                 Assert.Equal(DialogResult.OK, f.DialogResult)
+                                             End Sub)
+            Assert.Empty(said)
+            Assert.Equal("조제약", SetInfo.ItemNameVat)
+            Assert.Equal(2, SetInfo.VatYongSu)
+        Finally
+            If IO.File.Exists(ini) Then IO.File.Delete(ini)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A merchant's call log (GuraeGet's 담당리스트 menu hands it the merchant row): the merchant's own entries of
+    ''' ValraTraDam fill the sheet from row 9, newest first; another merchant's do not show.
+    ''' </summary>
+    <Fact>
+    Public Sub 거래처_통화기록이_최근것부터_시트에_든다()
+        Execute("INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261201", "견적 문의")
+        Execute("INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261215", "입금 확인")
+        Execute("INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "72", "20261216", "다른 거래처")
+        Dim merchant As New DataTable
+        For Each c In {"t_거래처코드", "t_상호", "t_사업종목", "t_대표자명", "t_사업자번호", "t_주민번호", "t_사업장지번", "t_사업장전화", "t_사업장FAX", "t_신청인성명", "t_신청인연락처", "t_순번", "t_카드사정보", "t_가맹점정보", "t_최초가입", "t_계정"}
+            merchant.Columns.Add(c)
+        Next
+        merchant.Rows.Add("71", "약국")
+        Dim said = Shown(New ValraTraDAM With {.pWORK = "조회", .dt거래처 = merchant},
+                         Sub(f)
+                             Assert.Equal("20261215", f.fpS.Cells(9, 1).Text)
+                             Assert.Equal("입금 확인", f.fpS.Cells(9, 23).Text)
+                             Assert.Equal("견적 문의", f.fpS.Cells(10, 23).Text)
+                             Assert.Equal("", f.fpS.Cells(11, 23).Text)
+                         End Sub)
+        Assert.Empty(said)
+    End Sub
+
+    ''' <summary>
+    ''' When the file the settings name is not there, clsDb.Connect says so and the staff lookup answers False,
+    ''' so PosName falls back to its own error text instead of the lookup failing.
+    ''' </summary>
+    <Fact>
+    Public Sub POS데이터베이스_파일이_없으면_접속실패를_알리고_담당자는_SYSTEM오류()
+        util.cfg("Dir", config.XDIR & "없는파일.MDB")
+        Try
+            Dim n As Integer = ProgramStart.Messages.Count
+            Assert.Equal("SYSTEM 오류", SetInfo.PosName)
+            SyncLock ProgramStart.Messages
+                Assert.Contains(ProgramStart.Messages.Skip(n), Function(m) m.StartsWith(": DataBase 접속에 실패 하였습니다."))
+            End SyncLock
+        Finally
+            util.cfg("Dir", config.XDIR & "LORMELIA.MDB")
+        End Try
+    End Sub
+
+End Class
