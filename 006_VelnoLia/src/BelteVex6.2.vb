@@ -57,11 +57,11 @@ Partial Public Class BelteVex6
     ''' <summary>
     ''' Config key for the option string.
     ''' </summary>
-    Dim xSAVE8 As String
+    Dim xSAVE8 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("BelteVex6.xSAVE8")
     ''' <summary>
     ''' Default option string, used when the stored one is empty.
     ''' </summary>
-    Dim xSAVEpi As String
+    Dim xSAVEpi As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("BelteVex6.xSAVEpi")
     ''' <summary>
     ''' Option string as loaded; the closing handler compares against it to skip a write when
     ''' nothing changed.
@@ -72,8 +72,8 @@ Partial Public Class BelteVex6
     ''' Display list for cb생산계획표시단가; al생산계획금액 is indexed by the same SelectedIndex, so both
     ''' arrays must keep the same order and length.
     ''' </summary>
-    Dim al생산계획표시단가() As String
-    Dim al생산계획금액() As String
+    Dim al생산계획표시단가() As String = {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("BelteVex6.al생산계획표시단가(0)")}
+    Dim al생산계획금액() As String = {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("BelteVex6.al생산계획금액(0)")}
     Dim xsave계획금액 As String
 
     Private Sub BelteVex6_Closing( _
@@ -167,10 +167,10 @@ Partial Public Class BelteVex6
         Me.cb품목정렬.DataSource = NTXITEM(-1, "", "")
         Me.cb품목정렬.MaxDropDownItems = 20
         ' SET LIMIT
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "/1/1")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "-01-01")
         ' The start defaults to the first day of the month of x가상시계 and the end to what ENDDAY
         ' gives for that date, so the default range is that whole month.
-        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) + "/1")
+        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) + "01")
         dt2.MinDate = dt1.MinDate
         dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         dt1.Format = DateTimePickerFormat.Custom
@@ -273,7 +273,7 @@ Partial Public Class BelteVex6
 
         ' Limits are set again before the values, for the same ordering reason as in
         ' BelteVex6_Load.
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "/1/1")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "-01-01")
         dt2.MinDate = dt1.MinDate       ' SET LIMIT
 
         ' Checked gives a single-day range on the real date Today; unchecked returns to the
@@ -282,7 +282,7 @@ Partial Public Class BelteVex6
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) + "/1")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) + "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -297,7 +297,7 @@ Partial Public Class BelteVex6
         ' A failed conversion or a date below MinDate is swallowed; since dt1 is assigned
         ' first, it may change while dt2 keeps its old value.
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) + "/1")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) + "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
         End Try
@@ -308,7 +308,7 @@ Partial Public Class BelteVex6
         Try
             ' Steps back from the current start, not from the clock, so repeated clicks walk
             ' back month by month; dt2 is derived from the new dt1.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) + "/1")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) + "01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
         End Try

@@ -118,6 +118,7 @@ Partial Public Class GURMULTI
             End If
 
             vmj()
+            fp품목 = vll : fp전표유틸 = vln
             FpS전표.DefaultStyle.CellType = TxtCell
             FpS전표.ColumnCount = fp전표유틸.fpS.ColumnCount
             ' Both pickers start no earlier than the first day of svSTARTYEAR. The default range

@@ -60,7 +60,7 @@ Public Class GitaSuper
     ''' <summary>
     ''' Cell type of column 0; its TextTrue text follows the per-ID mode.
     ''' </summary>
-    Dim cb1 As CheckBoxCellType
+    Dim cb1 As New CheckBoxCellType
     ''' <summary>
     ''' True while editing the settings of the ID in cb선택아이디 instead of company-wide; override keys
     ''' then get "_" &amp; ID appended.

@@ -28,7 +28,7 @@ Public Class IWOLJEGO
 #End Region
 
     '사용자 정의 변수
-    Dim lf000cfg거래처별, lf000cfg거래처별rev As String '파일
+    Dim lf000cfg거래처별 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("IWOLJEGO.lf000cfg거래처별"), lf000cfg거래처별rev As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("IWOLJEGO.lf000cfg거래처별rev") '파일
     ''' <summary>
     ''' oldP17 keeps the whole layout string read at load, so closing can skip rewriting it when
     ''' nothing changed. newP17 keeps only the column-width part of that string.

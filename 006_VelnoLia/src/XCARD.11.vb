@@ -3,14 +3,16 @@ Imports System.Data.OleDb
 Partial Class XCARD
 
     ''' <summary>
-    ''' Steps of the card ledger whose bodies are not in the sources: grid columns and reading, the
-    ''' info line, the auxiliary grid click, the totals, the VAT split, the logo, the terminal
-    ''' settings file, the post-approval step and the work log. They keep the callers' contracts
-    ''' and do nothing else.
+    ''' Grid columns and reading are the layout and G_CARD steps of the other pieces (fp초기화, atpm);
+    ''' the other steps' bodies are not in the sources: the info line, the auxiliary grid click, the
+    ''' totals, the VAT split, the logo, the terminal settings file, the post-approval step and the
+    ''' work log. They keep the callers' contracts and do nothing else.
     ''' </summary>
     Private Sub fpSetColumn목록()
+        fp초기화() : fp설정 = atph
     End Sub
     Private Sub fp자료읽기(ByVal cn As OleDbConnection, ByVal s조건 As String)
+        atpm(cn, s조건)
     End Sub
     Private Sub atpw()
     End Sub

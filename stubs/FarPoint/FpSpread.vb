@@ -532,8 +532,10 @@ Namespace FarPoint.Win.Spread
                 For c = 0 To cols - 1
                     Dim col = Grid.Columns(c), info = sv.Columns(c)
                     col.HeaderText = info.Label
+                    ' the width the sheet holds, down to the view's least (2); a zero width hides the column as the sheet shows it
+                    col.MinimumWidth = 2
                     col.Width = Math.Max(2, CInt(info.Width))
-                    col.Visible = info.Visible
+                    col.Visible = info.Visible AndAlso info.Width > 0
                     col.Resizable = If(info.Resizable, DataGridViewTriState.True, DataGridViewTriState.False)
                     col.Frozen = c < sv.FrozenColumnCount
                 Next

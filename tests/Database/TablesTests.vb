@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports VelnoLia
 
 ''' <summary>
@@ -13,33 +12,22 @@ Public Class TablesTests
     End Sub
 
     Private Shared Sub Run(ByVal ParamArray sql() As String)
-        Using conn As New OleDbConnection(ProgramStart.Database)
-            conn.Open()
-            Dim cmd As OleDbCommand = conn.CreateCommand
-            For Each s In sql
-                cmd.CommandText = s
-                cmd.ExecuteNonQuery()
-            Next
-        End Using
+        For Each s In sql
+            ProgramStart.Run(ProgramStart.Database, s)
+        Next
     End Sub
 
     ''' <summary>Shows the screen the way the menu opens it (menuGO.F폼객체, separate window), as a logged-in user.</summary>
     Private Function Open(ByVal name As String, ByVal p1 As Object) As Form
-        id = config.xID : level = config.xPassLevel : layout = util.cfg숫자("FORM")
-        config.xID = "TABLES"
-        config.xPassLevel = New String("1"c, 400)
-        util.cfg("FORM", 1)
-        ProgramStart.Thrown.Clear()
+        ProgramStart.LogIn()
         Dim f As Form = menuGO.F폼객체(name, p1)
         f.Show()
         Application.DoEvents()
         Return f
     End Function
 
-    Private id, level As String, layout As Decimal
-
     Private Sub Done(ByVal f As Form)
-        config.xID = id : config.xPassLevel = level : util.cfg("FORM", layout)
+        ProgramStart.LogOut()
         f.Close()
         f.Dispose()
         Application.DoEvents()

@@ -22,16 +22,12 @@ Public Class MainMenuTests
     End Sub
 
     ''' <summary>
-    ''' Runs a menu step as a user logged in with the given permission string (what LOGO2015.F확인 reads
-    ''' from SYSADMIN.PASSLEVEL; "1" grants a position) and returns the windows it opened, closing them after.
+    ''' Runs a menu step as a user logged in with the given permission string (ProgramStart.LogIn) and
+    ''' returns the windows it opened, closing them after.
     ''' </summary>
     Private Function Opened(ByVal menuStep As Action, Optional ByVal passLevel As String = Nothing) As List(Of String)
         Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim id As String = config.xID, level As String = config.xPassLevel
-        Dim layout As Decimal = util.cfg숫자("FORM")
-        config.xID = "MENU"
-        config.xPassLevel = If(passLevel, New String("1"c, 400))
-        util.cfg("FORM", 1)
+        ProgramStart.LogIn(passLevel)
         Try
             Try
                 menuStep()
@@ -46,9 +42,7 @@ Public Class MainMenuTests
             Application.DoEvents()
             Return windows.Select(Function(f) f.GetType().Name).ToList
         Finally
-            util.cfg("FORM", layout)
-            config.xID = id
-            config.xPassLevel = level
+            ProgramStart.LogOut()
         End Try
     End Function
 

@@ -5,6 +5,7 @@ Imports VelnoLia
 ''' The POS window of issue 6 that reads the POS database through clsDb (fmVatWrite) and the merchant's call log
 ''' ValraTraDAM. The POS database is the one its settings name: the kind config.XDB ("Access") and the file
 ''' SetInfo.XdbDir, the setting "Dir" (the MDB file fmSetUp shows); here that is the program's own database.
+''' The customer display (POS보조화면) opens on the second monitor.
 ''' </summary>
 Public Class PosScreenTests
 
@@ -111,6 +112,24 @@ Public Class PosScreenTests
             End SyncLock
         Finally
             util.cfg("Dir", config.XDIR & "LORMELIA.MDB")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The customer display, opened as fmDalteVelMain's 고객화면디스플레이 opens it when a customer resolution is set
+    ''' (POSconfig's 1024x768 choice) and Windows reports a second monitor: it places itself right of the first
+    ''' screen, where it takes the second to be. Needs the README's two-screen Xvfb.
+    ''' </summary>
+    <Fact>
+    Public Sub 고객화면이_두번째_모니터에_열린다()
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
+        Try
+            SetInfo.ScrResolution고객 = clsSetInfo.eScrResolution.scr1280x1024
+            POSutil.xPOS고객화면 = New POS보조화면
+            Shown(POSutil.xPOS고객화면, Sub(f) Assert.True(f.Left >= Screen.AllScreens(0).Bounds.Right, f.Bounds.ToString))
+        Finally
+            POSutil.xPOS고객화면 = Nothing
+            If IO.File.Exists(ini) Then IO.File.Delete(ini)
         End Try
     End Sub
 

@@ -84,6 +84,39 @@ Friend Module ProgramStart
         End Try
     End Sub
 
+    Private savedUser() As Object
+
+    ''' <summary>
+    ''' Acts as a logged-in user (what LOGO2015.F확인 leaves: xID and the permission string read from SYSADMIN.PASSLEVEL,
+    ''' "1" grants a position; every right unless passLevel says otherwise), with screens in separate windows: the
+    ''' program's own "FORM" = 1 layout (MainMdi's menu-style switch), since an MDI child needs Main shown. Clears Thrown.
+    ''' </summary>
+    Friend Sub LogIn(Optional ByVal passLevel As String = Nothing)
+        savedUser = {config.xID, config.xPassLevel, util.cfg숫자("FORM")}
+        config.xID = "MENU"
+        config.xPassLevel = If(passLevel, New String("1"c, 400))
+        util.cfg("FORM", 1)
+        Thrown.Clear()
+    End Sub
+
+    Friend Sub LogOut()
+        config.xID = CStr(savedUser(0)) : config.xPassLevel = CStr(savedUser(1)) : util.cfg("FORM", savedUser(2))
+    End Sub
+
+    ''' <summary>Runs one statement of a test's own data on a database; a SELECT answers its first value.</summary>
+    Friend Function Run(ByVal connStr As String, ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using conn As New OleDbConnection(connStr)
+            conn.Open()
+            Dim cmd As OleDbCommand = conn.CreateCommand
+            cmd.CommandText = sql
+            For Each v In values
+                cmd.Parameters.AddWithValue("?", v)
+            Next
+            If sql.StartsWith("SELECT") Then Return cmd.ExecuteScalar()
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
     ''' <summary>The tables the setup makes in a new local database, each from its DBCreate template.</summary>
     Friend ReadOnly SetupTables() As String = {"COMMANDER", "MEMOS", "USERSINI", "USERS", "ITEM", "PARTCODE", "GURAE", "SA", "sqMEMBER", "POST", "WOL91", "HAL", "GTIT", "PRICE", "VAT", "BALJU", "SUJU", "FAX", "SERIAL", "PART", "EM", "ILHIS", "JUNPO", "MISUSTAT", "USENET", "PASS", "JIMOK", "sqGEJONG", "sqCFGSV", "ITSUB", "ITSUB2", "SAPAY2", "ACC05", "SA05", "MISU05", "IL05", "SILSA", "IT05", "IT05001", "ITN05", "CID", "SCHEDULE", "VATITEM", "CARD", "BANK", "ITSUB3"}
 
@@ -128,6 +161,8 @@ Friend Module ProgramStart
         End Using
 
         AddHandler Application.ThreadException, Sub(sender, e) Thrown.Add(e.Exception.GetType().Name & ": " & e.Exception.Message)
+        ' MainStart.Start's first step, before the hidden texts stop it: the program's version (VER_NO, VER_NO_SUB).
+        GetType(MainStart).GetMethod("VersionSet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New MainStart, Nothing)
         config.ini = New Dr_ini(config.XDIR & "dr200.ini")
         config.ini.F공통처리초기화읽기("", False)
         LoadCfg(True)

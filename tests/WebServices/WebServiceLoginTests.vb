@@ -20,52 +20,39 @@ Public Class WebServiceLoginTests
         IO.Directory.CreateDirectory(dir)
         Dim company As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dir & "/LORMELIA.MDB"
         Call New ADOX.Catalog().Create(company)
-        Run(company, "CREATE TABLE sm_Users (c아이디 nvarchar(20), c패스워드 nvarchar(255), c이름 nvarchar(50), cEMPID nvarchar(20))")
-        Run(company, "INSERT INTO sm_Users (c아이디, c패스워드, c이름) VALUES (?,?,?)", webId, "PW1", "김주문")
-        Run(smart, "INSERT INTO sm_Suppliers (nSupno, cWEBID, nStatus, cHOST_ADDRS, cHostDB_Path, cHostDB_Name, cHostDB_Password, LCount) VALUES (?,?,0,'C',?,'LORMELIA.MDB','',4)",
+        ProgramStart.Run(company, "CREATE TABLE sm_Users (c아이디 nvarchar(20), c패스워드 nvarchar(255), c이름 nvarchar(50), cEMPID nvarchar(20))")
+        ProgramStart.Run(company, "INSERT INTO sm_Users (c아이디, c패스워드, c이름) VALUES (?,?,?)", webId, "PW1", "김주문")
+        ProgramStart.Run(smart, "INSERT INTO sm_Suppliers (nSupno, cWEBID, nStatus, cHOST_ADDRS, cHostDB_Path, cHostDB_Name, cHostDB_Password, LCount) VALUES (?,?,0,'C',?,'LORMELIA.MDB','',4)",
             Environment.TickCount And &HFFFFFF, webId, dir.Trim("/"c).Replace("/", "\"))
     End Sub
 
     Private Shared Sub Table(ByVal connStr As String, ByVal sql As String)
         Try
-            Run(connStr, sql)
+            ProgramStart.Run(connStr, sql)
         Catch ex As OleDbException When ex.Message.Contains("already exists")
         End Try
     End Sub
-
-    Private Shared Function Run(ByVal connStr As String, ByVal sql As String, ByVal ParamArray values() As Object) As Object
-        Using conn As New OleDbConnection(connStr)
-            conn.Open()
-            Dim cmd As OleDbCommand = conn.CreateCommand
-            cmd.CommandText = sql
-            For Each v In values
-                cmd.Parameters.AddWithValue("?", v)
-            Next
-            If sql.StartsWith("SELECT") Then Return cmd.ExecuteScalar()
-            Return cmd.ExecuteNonQuery()
-        End Using
-    End Function
 
     ' A company whose use runs to 2099 signs in with its user's id and password (any case): the answer is the
     ' program's key of the three (FEncry.F암호걸기: empty on every machine, its DES key is not 8 bytes, see
     ' web/start.sh), and the SMART database counts the login and keeps who made it.
     <Fact>
     Public Sub LoginStrSignsInThroughHostSmartAndCompanyDatabases()
-        Run(smart, "INSERT INTO PKLGUBS (회사코드, 사번, 사용종료일) VALUES (?,?,?)", webId, webId, "2099-12-31")
+        ProgramStart.Run(smart, "INSERT INTO PKLGUBS (회사코드, 사번, 사용종료일) VALUES (?,?,?)", webId, webId, "2099-12-31")
         Assert.Equal(VelnoLia.FEncry.F암호걸기(webId & "," & webId & ",PW1", False), client.LoginStr(webId, webId.ToLower, "pw1"))
-        Assert.Equal(5L, CLng(Run(smart, "SELECT LCount FROM sm_Suppliers WHERE cWEBID=?", webId)))
-        Assert.Equal(webId, Run(smart, "SELECT cout_IP FROM sm_Suppliers WHERE cWEBID=?", webId))
+        Assert.Equal(5L, CLng(ProgramStart.Run(smart, "SELECT LCount FROM sm_Suppliers WHERE cWEBID=?", webId)))
+        Assert.Equal(webId, ProgramStart.Run(smart, "SELECT cout_IP FROM sm_Suppliers WHERE cWEBID=?", webId))
     End Sub
 
     ' The refusals, each read from its table: no host entry, use ended (with its date), account blocked, wrong password.
     <Fact>
     Public Sub LoginStrRefusesByTheData()
         Assert.Equal("Not Found Provider.", client.LoginStr(webId, webId, "PW1"))
-        Run(smart, "INSERT INTO PKLGUBS (회사코드, 사번, 사용종료일) VALUES (?,?,?)", webId, webId, "2020-12-31")
+        ProgramStart.Run(smart, "INSERT INTO PKLGUBS (회사코드, 사번, 사용종료일) VALUES (?,?,?)", webId, webId, "2020-12-31")
         Assert.Equal("Expired: 2020-12-31", client.LoginStr(webId, webId, "PW1"))
-        Run(smart, "UPDATE PKLGUBS SET 사용종료일='2099-12-31' WHERE 회사코드=?", webId)
+        ProgramStart.Run(smart, "UPDATE PKLGUBS SET 사용종료일='2099-12-31' WHERE 회사코드=?", webId)
         Assert.Equal("Sorry, Not Matching Password Value.", client.LoginStr(webId, webId, "PW2"))
-        Run(smart, "UPDATE sm_Suppliers SET nStatus=1 WHERE cWEBID=?", webId)
+        ProgramStart.Run(smart, "UPDATE sm_Suppliers SET nStatus=1 WHERE cWEBID=?", webId)
         Assert.Equal("Sorry, It's blocked account.[Err:Block]", client.LoginStr(webId, webId, "PW1"))
     End Sub
 
