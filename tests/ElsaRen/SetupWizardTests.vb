@@ -189,18 +189,18 @@ Public Class SetupWizardTests
         마법사로(
             Sub(w, btNext)
                 Dim btHelp As Button = w.WizardControl1.Controls.OfType(Of Button).First(Function(b) b.Text = w.WizardControl1.HelpText)
-                ' The window closes once no message box is left over it, noting which of its controls are off.
-                Dim 본창 As New List(Of String)
+                ' The window closes once no message box is left over it (its Load may still be ending then); which of its
+                ' controls are off is read when the dialog has returned.
+                Dim 본창 As New List(Of Form)
                 ProgramStart.Answering(Function(f) TypeOf f Is ElsaRen.HelpInstall AndAlso f.Visible,
                                        Sub(f)
-                                           본창.Add(f.GetType.Name & ": " & String.Join(", ", f.Controls.Cast(Of Control).Where(Function(c) Not c.Enabled).Select(Function(c) c.Name & " off")))
+                                           본창.Add(f)
                                            f.Close()
                                        End Sub, AddressOf btHelp.PerformClick)
                 Assert.Single(메시지)
-                Assert.Single(본창)
-                Assert.StartsWith("HelpInstall: ", 본창(0))
-                Assert.Contains("cb자주사용 off", 본창(0))
-                Assert.Contains("bt세부내용보기 off", 본창(0))
+                Dim off = 본창.Single.Controls.Cast(Of Control).Where(Function(c) Not c.Enabled).Select(Function(c) c.Name)
+                Assert.Contains("cb자주사용", off)
+                Assert.Contains("bt세부내용보기", off)
                 Assert.False(ElsaRen.Config.is설치도움말창)
             End Sub)
     End Sub

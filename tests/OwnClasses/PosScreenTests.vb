@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports VelnoLia
 
 ''' <summary>
@@ -34,21 +33,6 @@ Public Class PosScreenTests
         End SyncLock
     End Function
 
-    Private Shared Function Execute(ByVal sql As String, ParamArray values() As Object) As Integer
-        Using conn As New OleDbConnection(ProgramStart.Database)
-            conn.Open()
-            Dim cmd As OleDbCommand = conn.CreateCommand
-            cmd.CommandText = sql
-            For Each v In values
-                cmd.Parameters.AddWithValue("?", v)
-            Next
-            cmd.ExecuteNonQuery()
-            cmd.CommandText = "SELECT @@IDENTITY"
-            cmd.Parameters.Clear()
-            Return CInt(cmd.ExecuteScalar)
-        End Using
-    End Function
-
     ''' <summary>
     ''' The invoice item-name window of the POS payment (clsPanme, 거래명세서세금계산서): its note is the POS
     ''' staff member's name from SR_Sawon (SetInfo.PosName through clsDbDrSawon), and OK keeps the choices in SetInfo.
@@ -57,7 +41,8 @@ Public Class PosScreenTests
     Public Sub 세금계산서_품목명창이_POS담당자를_읽고_선택을_남긴다()
         Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
         Try
-            SetInfo.SawonCode = Execute("INSERT INTO SR_Sawon (Name, ToDrName) VALUES (?, ?)", "김", "김약사")
+            ProgramStart.Run(ProgramStart.Database, "INSERT INTO SR_Sawon (Name, ToDrName) VALUES (?, ?)", "김", "김약사")
+            SetInfo.SawonCode = CInt(ProgramStart.Run(ProgramStart.Database, "SELECT MAX(Code) FROM SR_Sawon"))
             Dim said = Shown(New fmVatWrite, Sub(f)
                                                  Assert.Equal("김약사원장", f.tbVatBigo.Text)
                                                  f.tbVatItemName.Text = "조제약"
@@ -79,9 +64,9 @@ Public Class PosScreenTests
     ''' </summary>
     <Fact>
     Public Sub 거래처_통화기록이_최근것부터_시트에_든다()
-        Execute("INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261201", "견적 문의")
-        Execute("INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261215", "입금 확인")
-        Execute("INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "72", "20261216", "다른 거래처")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261201", "견적 문의")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261215", "입금 확인")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "72", "20261216", "다른 거래처")
         Dim merchant As New DataTable
         For Each c In {"t_거래처코드", "t_상호", "t_사업종목", "t_대표자명", "t_사업자번호", "t_주민번호", "t_사업장지번", "t_사업장전화", "t_사업장FAX", "t_신청인성명", "t_신청인연락처", "t_순번", "t_카드사정보", "t_가맹점정보", "t_최초가입", "t_계정"}
             merchant.Columns.Add(c)
