@@ -43,6 +43,13 @@ Public Class SetupWizardTests
         End Get
     End Property
 
+    ''' <summary>The user's way to page 2: the full install chosen, the terms accepted, Next.</summary>
+    Private Shared Sub 제품번호쪽으로(ByVal w As ElsaRen.SetupWizard, ByVal btNext As Button)
+        w.btn경영박사설치.PerformClick()
+        w.rd동의함.Checked = True
+        btNext.PerformClick()
+    End Sub
+
     ''' <summary> Opens the wizard on its first page and hands it and its Next button to the test; closes it after. </summary>
     Private Sub 마법사로(ByVal 단계 As Action(Of ElsaRen.SetupWizard, Button))
         Directory.CreateDirectory(폴더)
@@ -139,9 +146,7 @@ Public Class SetupWizardTests
     Public Sub 제품번호인증은_인증서버에_닿지않으면_제품번호쪽에_남는다()
         마법사로(
             Sub(w, btNext)
-                w.btn경영박사설치.PerformClick()
-                w.rd동의함.Checked = True
-                btNext.PerformClick()
+                제품번호쪽으로(w, btNext)
                 w.rd경영박사ERP.Checked = True
                 w.tb제품번호1.Text = "1234"
                 w.tb제품번호2.Text = "5678"
@@ -166,9 +171,7 @@ Public Class SetupWizardTests
     Public Sub 키락쪽은_키락이_응답하지않으면_인식불가로_남는다()
         마법사로(
             Sub(w, btNext)
-                w.btn경영박사설치.PerformClick()
-                w.rd동의함.Checked = True
-                btNext.PerformClick()
+                제품번호쪽으로(w, btNext)
                 w.llb키락전환.GetType.GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.llb키락전환, New Object() {New LinkLabelLinkClickedEventArgs(w.llb키락전환.Links(0))})
                 Assert.Equal(4, w.WizardControl1.SelectedPageIndex)
                 w.rd2007.Checked = True
@@ -210,9 +213,7 @@ Public Class SetupWizardTests
     Public Sub 제품번호도움말버튼은_제품번호도움말창을_연다()
         마법사로(
             Sub(w, btNext)
-                w.btn경영박사설치.PerformClick()
-                w.rd동의함.Checked = True
-                btNext.PerformClick()
+                제품번호쪽으로(w, btNext)
                 w.rd경영박사ERP.Checked = True
                 w.bt제품번호도움말.PerformClick()
                 Dim help As ElsaRen.SerialNumberHelp = Application.OpenForms.OfType(Of ElsaRen.SerialNumberHelp).Single

@@ -41,6 +41,21 @@ Public Class OutsideScreenTests
     End Sub
 
     ''' <summary>
+    ''' Shows a backup screen on a backup folder the way the emergency path opens it (its ChkPass("6L") would end the
+    ''' program: F메뉴포인터 knows no such code), with a zip password when one is given.
+    ''' </summary>
+    Private Shared Function Shown(ByVal b As Backup, ByVal folder As String, Optional ByVal password As String = Nothing) As Backup
+        b.is긴급복구 = True
+        b.Show()
+        b.lb백업폴더.Text = config.XDIR & folder
+        If password IsNot Nothing Then
+            b.ck압축패스워드입력.Checked = True
+            b.tb암호.Text = password : b.tb암호확인.Text = password
+        End If
+        Return b
+    End Function
+
+    ''' <summary>
     ''' Backup zips the database folder's data files and the program's settings into the chosen
     ''' folder; the restore screen, opened the way the Recover screen opens it, puts the data back and
     ''' asks the program to end.
@@ -50,20 +65,13 @@ Public Class OutsideScreenTests
         Dim data As String = config.XDIR & "장부.dr"
         WithBackupRun(data, "백업한 자료",
             Sub()
-                ' ChkPass("6L") would end the program (F메뉴포인터 knows no such code): both open as the emergency path does.
-                Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
-                b.is긴급복구 = True
-                b.Show()
-                b.lb백업폴더.Text = config.XDIR & "BACK\"
+                Dim b As Backup = Shown(CType(menuGO.F폼객체("Backup", "백업화면"), Backup), "BACK\")
                 b.bt백업.PerformClick()
                 b.Close()
                 Assert.True(File.Exists(config.XDIR & "BACK\velnolia.zip"))
 
                 File.WriteAllText(data, "나중에 망가진 자료")
-                Dim r As New Backup("자료백업", False, False)
-                r.is긴급복구 = True
-                r.Show()
-                r.lb백업폴더.Text = config.XDIR & "BACK\"
+                Dim r As Backup = Shown(New Backup("자료백업", False, False), "BACK\")
                 r.bt복구.PerformClick()
 
                 Assert.True(r.IsDisposed)
@@ -81,22 +89,12 @@ Public Class OutsideScreenTests
         Dim data As String = config.XDIR & "암호장부.dr"
         WithBackupRun(data, "암호로 지킨 자료",
             Sub()
-                Dim b As Backup = CType(menuGO.F폼객체("Backup", "백업화면"), Backup)
-                b.is긴급복구 = True
-                b.Show()
-                b.lb백업폴더.Text = config.XDIR & "BACK암호\"
-                b.ck압축패스워드입력.Checked = True
-                b.tb암호.Text = "1234" : b.tb암호확인.Text = "1234"
+                Dim b As Backup = Shown(CType(menuGO.F폼객체("Backup", "백업화면"), Backup), "BACK암호\", "1234")
                 b.bt백업.PerformClick()
                 b.Close()
 
                 File.WriteAllText(data, "바뀐 자료")
-                Dim r As New Backup("자료백업", False, False)
-                r.is긴급복구 = True
-                r.Show()
-                r.lb백업폴더.Text = config.XDIR & "BACK암호\"
-                r.ck압축패스워드입력.Checked = True
-                r.tb암호.Text = "9999" : r.tb암호확인.Text = "9999"
+                Dim r As Backup = Shown(New Backup("자료백업", False, False), "BACK암호\", "9999")
                 r.bt복구.PerformClick()
                 Assert.Equal("바뀐 자료", File.ReadAllText(data))
                 Assert.Contains(ProgramStart.Messages, Function(m) m.Contains("파일복구에 실패하였습니다"))
