@@ -50,12 +50,12 @@ Public Class fmQuickRegItem
         Dim i As Integer
         Dim row As DataRow
         dbPartCodes = New clsDbDrPartCode
-        ' When the lookup succeeds, every row of DTselect becomes one combo entry such as "name -
-        ' grade", added in row order.
+        ' When the lookup succeeds, every row of DTselect becomes one combo entry "PARTNAME -
+        ' PARTCODE", added in row order.
         If dbPartCodes.SelectDataTable("", clsSetInfo.eHowSearchPartCode.FindPartName) Then
             i = 0
             For Each row In dbPartCodes.DTselect.Rows
-                cbPartName.Items.Add(row("name") & " - " & CStr(row("grade")))
+                cbPartName.Items.Add(row("PARTNAME") & " - " & CStr(row("PARTCODE")))
                 i = i + 1
             Next
         End If
@@ -95,8 +95,8 @@ Public Class fmQuickRegItem
         carray.Add("", "category")
         carray.Add("", "bigo")
         ' The combo items were added in the same order as the DTselect rows, so SelectedIndex
-        ' picks the matching row and its "value" column.
-        carray.Add(dbPartCodes.DTselect.Rows(cbPartName.SelectedIndex)("value"), "partcode") '부위명
+        ' picks the matching row and its "PARTCODE" column.
+        carray.Add(dbPartCodes.DTselect.Rows(cbPartName.SelectedIndex)("PARTCODE"), "partcode") '부위명
         carray.Add(0, "maker")
         carray.Add(0, "vcode")
 

@@ -244,4 +244,27 @@ Public Class OwnClassesTests
         Assert.Contains("/Count 1", Text.Encoding.ASCII.GetString(pdf))
     End Sub
 
+    ''' <summary>
+    ''' The quick item registration that fmDalteVelMain opens for a barcode it does not know (ShowDialog): its part list
+    ''' comes from DRPART through clsDbDrPartCode in the POS database the setting "Dir" names, and the barcode is filled in.
+    ''' </summary>
+    <Fact>
+    Public Sub 신속등록창이_부위목록과_바코드로_열린다()
+        util.cfg("Dir", config.XDIR & "LORMELIA.MDB")
+        modCommon.SetInfo = New clsSetInfo
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO DRPART (PARTCODE, PARTNAME) VALUES (?, ?)", "07", "어깨")
+        ProgramStart.Thrown.Clear()
+        Dim part As String = Nothing, barcode As String = Nothing
+        Using f As New fmQuickRegItem("8801234567893", fmQuickRegItem.eMode.BarCode)
+            ProgramStart.Answering(Function(o) o Is f, Sub(o)
+                                                           part = CStr(Find(Of ComboBox)(f, "cbPartName").SelectedItem)
+                                                           barcode = f.BarCode
+                                                           f.Close()
+                                                       End Sub, Sub() f.ShowDialog())
+        End Using
+        Assert.Empty(ProgramStart.Thrown)
+        Assert.Equal("어깨 - 07", part)
+        Assert.Equal("8801234567893", barcode)
+    End Sub
+
 End Class
