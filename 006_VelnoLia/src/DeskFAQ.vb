@@ -21,13 +21,13 @@ Public Class DeskFAQ
     ''' Key under which the layout string is read at load and written back at close. HST_Def is the
     ''' value used when nothing is stored.
     ''' </summary>
-    Dim HST_config As String
+    Dim HST_config As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("DeskFAQ.HST_config")
     ''' <summary>
     ''' Layout string as read at load. Closing compares against it so an unchanged layout is not
     ''' written again.
     ''' </summary>
     Dim HST_cfgOLD As String
-    Dim HST_Def As String
+    Dim HST_Def As String = ""
     ''' <summary>
     ''' Part of the layout string from character 19 onward: three characters per grid column width,
     ''' then the OR flag, then the sort word.

@@ -34,12 +34,12 @@ Public Class Desk직원게시판
     ''' </summary>
     Dim lastRunDate As Date
 
-    Dim imsi_Load_CFG As String
+    Dim imsi_Load_CFG As String = ""
     ''' <summary>
     ''' Holds the layout string as read at load, so FormClosing can skip the write when nothing
     ''' changed.
     ''' </summary>
-    Dim CUR_CONFIG_FILE As String
+    Dim CUR_CONFIG_FILE As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("Desk직원게시판.CUR_CONFIG_FILE")
     Dim CUR_COLUMN_WIDTH As String
     Dim x화면사이즈 As String
     Dim x화살표속 As String

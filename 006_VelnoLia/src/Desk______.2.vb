@@ -29,10 +29,10 @@ Partial Public Class Desk서비스메신저
     ''' </summary>
     Private hpq As String
     Private hpr As String
-    Private hps As String
-    Private hpt As String
-    Private hpu As String
-    Private hpv As String
+    Private hps As String = ""
+    Private hpt As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("hpt")
+    Private hpu As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("hpu")
+    Private hpv As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("hpv")
     Private hqo As String
     Private hqp As String
     Private hqs As String

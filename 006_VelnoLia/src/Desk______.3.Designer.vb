@@ -970,7 +970,7 @@ Partial Class Desk서비스메신저
         '
         'i평가아이콘
         '
-        Me.i평가아이콘.ImageStream = CType(resources.GetObject(""), System.Windows.Forms.ImageListStreamer)
+        Me.i평가아이콘.ImageStream = CType(resources.GetObject("i평가아이콘.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.i평가아이콘.TransparentColor = System.Drawing.Color.Transparent
         Me.i평가아이콘.Images.SetKeyName(0, "")
         Me.i평가아이콘.Images.SetKeyName(1, "")

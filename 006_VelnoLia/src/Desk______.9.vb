@@ -13,7 +13,7 @@ Partial Public Class Desk서비스메신저
     ''' Start of the 30-second auto-refresh countdown; the one-second tick resets it after each
     ''' refresh and whenever auto-refresh is blocked.
     ''' </summary>
-    Dim db_time As DateTime
+    Dim db_time As DateTime = Now
     ''' <summary>
     ''' Time elapsed since db_time, recomputed on every tick; it drives both the refresh trigger
     ''' and the countdown text on ck자동갱신.

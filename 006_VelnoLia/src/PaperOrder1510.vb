@@ -40,8 +40,8 @@ Public Class PaperOrder1510
     ''' skips the write when nothing changed.
     ''' </summary>
     Dim 최종결과 As String
-    Dim 초기값 As String
-    Dim CFG코드 As String
+    Dim 초기값 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("PaperOrder1510.초기값")
+    Dim CFG코드 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("PaperOrder1510.CFG코드")
     ''' <summary>
     ''' Stays False until Load has restored every control, so rd발행희망_CheckedChanged ignores the
     ''' radio changes that Load itself causes.

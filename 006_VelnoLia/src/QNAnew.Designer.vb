@@ -58,6 +58,11 @@ Partial Class QNAnew
         Me.ctm질문자메일기억 = New System.Windows.Forms.MenuItem
         Me.i평가아이콘 = New System.Windows.Forms.ImageList(Me.components)
         Me.tm읽기요청 = New System.Windows.Forms.Timer(Me.components)
+        ' Text holders the code fills and reads (help numbers, waiting count, average time); not placed on the form.
+        Me.lb상세도움말1 = New System.Windows.Forms.Label
+        Me.lb상세도움말2 = New System.Windows.Forms.Label
+        Me.bt접수상태 = New System.Windows.Forms.Button
+        Me.lb평균처리시간 = New System.Windows.Forms.Label
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1.SuspendLayout()
         Me.Panel2.SuspendLayout()

@@ -95,8 +95,8 @@ Public Class QNAnew
     ''' is크기 holds the layout string from the last load. Closing writes a new one under is크기키 only
     ''' when it differs. is초기크기 is the default layout used when nothing is stored.
     ''' </summary>
-    Dim is초기크기 As String
-    Dim is크기키 As String
+    Dim is초기크기 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("QNAnew.is초기크기")
+    Dim is크기키 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("QNAnew.is크기키")
     Dim is크기 As String
     Dim is폭글자 As String
 

@@ -13,11 +13,11 @@ Partial Public Class Schedule
     ''' Default layout string: height (4), width (4), top (5) and left (5) fields from position 1,
     ''' then one flag character per checkbox from position 19.
     ''' </summary>
-    Private f폼설정값 As String
+    Private f폼설정값 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("Schedule.f폼설정값")
     ''' <summary>
     ''' Key under which F폼설정 reads the layout string and FormClosing writes it back.
     ''' </summary>
-    Private a폼설정 As String
+    Private a폼설정 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("Schedule.a폼설정")
     ''' <summary>
     ''' Layout string as loaded; FormClosing compares against it so the setting is only written when
     ''' something changed.

@@ -17,7 +17,7 @@ Partial Public Class ValraTraPopUp
     ''' maximized or minimized one. The string is built as height (4 characters), width (4), top
     ''' (5) and left (5), the same positions that Sub_Size조정 reads back.
     ''' </summary>
-    Private Sub form는_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub form는_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = FormWindowState.Normal
         Dim Sc = ""
         Sc = Sc & drSTR(Me.Height, 4)
@@ -34,7 +34,7 @@ Partial Public Class ValraTraPopUp
     ''' Escape cancels and closes the popup; any other key marks the sheet as changed through
     ''' b변경1.
     ''' </summary>
-    Private Sub Key_down(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Key_down(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyCode
             Case Keys.Escape
@@ -50,7 +50,7 @@ Partial Public Class ValraTraPopUp
     ''' the positions gathered by the scan, and Protect is switched on last so the Locked flags
     ''' set along the way take effect.
     ''' </summary>
-    Private Sub form_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         fpS.DefaultStyle.Locked = True
         fpS.ColumnHeader.Visible = False
         fpS.RowHeader.Visible = False

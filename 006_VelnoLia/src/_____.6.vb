@@ -23,8 +23,8 @@ Partial Public Class 입출고검수
     ''' ps검수변수기본값 the text read at load, which Load then trims step by step as it consumes each
     ''' part.
     ''' </summary>
-    Dim ps검수변수명 As String
-    Dim ps검수변수값 As String
+    Dim ps검수변수명 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("입출고검수.ps검수변수명")
+    Dim ps검수변수값 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("입출고검수.ps검수변수값")
     Dim ps검수변수기본값 As String
     Dim pb자료출력자동 As Boolean
     Dim MySerial1 As SerialPort

@@ -622,14 +622,14 @@ Public Class fmPay
 
     ''' <summary>
     ''' Runs on every close, cancel included, so the caller always gets the cash box amount, the
-    ''' change, and InfoMessage set to the formatted change.
+    ''' change, and the change message (eMsg.거스름돈안내) with the formatted change.
     ''' </summary>
     Private Sub fmPay_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ''''Double Pay용 업데이트
         n받은금액 = drVAL(tbCashGum.Text)
         n거스름돈 = clsPayment객체.MoneyChange
-        InfoMessage = NumStr(clsPayment객체.MoneyChange)
+        InfoMessage(NumStr(clsPayment객체.MoneyChange)) = eMsg.거스름돈안내
 
     End Sub
 End Class

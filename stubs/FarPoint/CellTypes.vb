@@ -49,6 +49,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Interface
 
     ''' Shows a value as it is, numbers through the number format when one is set.
+    <Serializable>
     Public Class GeneralCellType
         Implements ICellFormat
         Public Property NumberFormat As NumberFormatInfo
@@ -91,6 +92,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' Keeps what is typed as text.
+    <Serializable>
     Public Class TextCellType
         Implements ICellFormat
         Public Property WordWrap As Boolean
@@ -120,6 +122,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' Keeps a number; shows it with its decimal places and separators.
+    <Serializable>
     Public Class NumberCellType
         Implements ICellFormat
         Public Property DecimalPlaces As Integer = 2
@@ -158,6 +161,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' Keeps a fraction; shows it as a percent.
+    <Serializable>
     Public Class PercentCellType
         Implements ICellFormat
         Public Property DecimalPlaces As Integer = 0
@@ -198,6 +202,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' Keeps True or False; the view shows a check box.
+    <Serializable>
     Public Class CheckBoxCellType
         Implements ICellFormat
         Public Property TextTrue As String
@@ -227,6 +232,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' Offers a list of items to pick from; keeps the picked text.
+    <Serializable>
     Public Class ComboBoxCellType
         Implements ICellFormat
         Public Property Items As String() = New String() {}
@@ -250,6 +256,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' A push button; a click raises the grid's ButtonClicked.
+    <Serializable>
     Public Class ButtonCellType
         Implements ICellFormat
         Public Property Text As String
@@ -273,6 +280,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' Keeps an image.
+    <Serializable>
     Public Class ImageCellType
         Implements ICellFormat
         Public Property Style As FarPoint.Win.RenderStyle
@@ -293,6 +301,7 @@ Namespace FarPoint.Win.Spread.CellType
     End Class
 
     ''' Keeps rich text; shows its plain text.
+    <Serializable>
     Public Class RichTextCellType
         Implements ICellFormat
         Public Property [ReadOnly] As Boolean
@@ -390,6 +399,7 @@ End Namespace
 
 Namespace FarPoint.Win.Spread
     ''' How a cell looks when a cell type paints it.
+    <Serializable>
     Public Class Appearance
         Public Property BackColor As Color
         Public Property ForeColor As Color

@@ -21,6 +21,7 @@ Namespace FarPoint.Win.Spread
     End Enum
 
     ' What a cell, row, column or style sets for itself; unset parts come from the next level.
+    <Serializable>
     Friend Class StyleData
         Public BackColor As Color = Color.Empty
         Public ForeColor As Color = Color.Empty
@@ -35,6 +36,7 @@ Namespace FarPoint.Win.Spread
         Public StyleName As String
     End Class
 
+    <Serializable>
     Friend Class CellData
         Inherits StyleData
         Public Value As Object
@@ -47,6 +49,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ' One row or column of a sheet or header.
+    <Serializable>
     Friend Class LineInfo
         Public Size As Single = -1
         Public Visible As Boolean = True
@@ -58,6 +61,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ' The cells of one part of a sheet (its data, its column header or its row header).
+    <Serializable>
     Friend Class Area
         Friend ReadOnly Sheet As SheetView
         Friend ReadOnly Kind As Integer   ' 0 data, 1 column header, 2 row header
@@ -207,6 +211,7 @@ Namespace FarPoint.Win.Spread
         End Sub
     End Class
 
+    <Serializable>
     Public Class Cell
         Friend ReadOnly Area As Area
         Friend ReadOnly R1, C1, R2, C2 As Integer
@@ -439,6 +444,7 @@ Namespace FarPoint.Win.Spread
         End Property
     End Class
 
+    <Serializable>
     Public Class Cells
         Friend ReadOnly Area As Area
         Friend Sub New(ByVal area As Area)
@@ -466,6 +472,7 @@ Namespace FarPoint.Win.Spread
         End Function
     End Class
 
+    <Serializable>
     Public Class Column
         Friend ReadOnly Area As Area
         Friend ReadOnly Index, Index2 As Integer
@@ -647,6 +654,7 @@ Namespace FarPoint.Win.Spread
         End Sub
     End Class
 
+    <Serializable>
     Public Class Columns
         Friend ReadOnly Area As Area
         Friend Sub New(ByVal area As Area)
@@ -689,6 +697,7 @@ Namespace FarPoint.Win.Spread
         End Property
     End Class
 
+    <Serializable>
     Public Class Row
         Friend ReadOnly Area As Area
         Private ReadOnly _index, _index2 As Integer
@@ -835,6 +844,7 @@ Namespace FarPoint.Win.Spread
         End Function
     End Class
 
+    <Serializable>
     Public Class Rows
         Friend ReadOnly Area As Area
         Friend Sub New(ByVal area As Area)
@@ -901,6 +911,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ''' A named set of cell settings; a sheet's DefaultStyle is one.
+    <Serializable>
     Public Class NamedStyle
         Friend Data As New StyleData
         Friend Owner As SheetView

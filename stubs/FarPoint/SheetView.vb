@@ -41,6 +41,7 @@ Namespace FarPoint.Win.Spread
         SelectionColors = 1
     End Enum
 
+    <Serializable>
     Public Class GridLine
         Public Sub New(ByVal type As GridLineType)
             Me.New(type, Color.Empty)
@@ -55,6 +56,7 @@ Namespace FarPoint.Win.Spread
         Public ReadOnly Property Color As Color
     End Class
 
+    <Serializable>
     Public Class SheetSkin
         Public Sub New(ByVal name As String, ByVal backColor As Color, ByVal cellBackColor As Color, ByVal cellForeColor As Color, ByVal gridLineColor As Color, ByVal gridLines As GridLines,
                        ByVal headerBackColor As Color, ByVal headerForeColor As Color, ByVal selectionBackColor As Color, ByVal selectionForeColor As Color, ByVal alternateBackColor As Color, ByVal alternateForeColor As Color,
@@ -77,6 +79,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ''' Sort key for SortRows: a column, its direction and the comparer.
+    <Serializable>
     Public Class SortInfo
         Public Sub New(ByVal index As Integer, ByVal ascending As Boolean)
             Me.New(index, ascending, Collections.Comparer.Default)
@@ -90,6 +93,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ''' The column header of a sheet: its rows of label cells over the sheet's columns.
+    <Serializable>
     Public Class ColumnHeader
         Friend ReadOnly Area As Area
         Friend Sub New(ByVal area As Area)
@@ -142,6 +146,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ''' The row header of a sheet: its columns of label cells beside the sheet's rows.
+    <Serializable>
     Public Class RowHeader
         Friend ReadOnly Area As Area
         Friend Sub New(ByVal area As Area)
@@ -177,6 +182,7 @@ Namespace FarPoint.Win.Spread
         End Property
     End Class
 
+    <Serializable>
     Public Class SheetView
         Implements System.ComponentModel.ISupportInitialize
         Friend Data As Area
@@ -188,11 +194,11 @@ Namespace FarPoint.Win.Spread
         Private _columnHeaderVisible As Boolean = True
         Private _rowHeaderVisible As Boolean = True
         Private _protect As Boolean = True
-        Friend Owner As FpSpread
+        <NonSerialized> Friend Owner As FpSpread
         Friend Suspended As Integer
 
         ''' Raised when cells change (False) or the layout of rows and columns changes (True).
-        Friend Event Changed(ByVal layout As Boolean)
+        <NonSerialized> Friend Event Changed(ByVal layout As Boolean)
 
         Public Sub New()
             Reset()
@@ -721,6 +727,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ''' Colours that repeat down the rows of a sheet (row r takes entry r Mod Count of those set).
+    <Serializable>
     Public Class AlternatingRows
         Friend ReadOnly Sheet As SheetView
         Friend ReadOnly Items As New List(Of AlternatingRow)
@@ -742,6 +749,7 @@ Namespace FarPoint.Win.Spread
         End Function
     End Class
 
+    <Serializable>
     Public Class AlternatingRow
         Private ReadOnly _sheet As SheetView
         Private _backColor As Color = Color.Empty
@@ -759,6 +767,7 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ''' Page settings a sheet prints with.
+    <Serializable>
     Public Class PrintInfo
         Public Property ShowColumnHeaders As Boolean = True
         Public Property ShowRowHeaders As Boolean = True
@@ -782,6 +791,7 @@ Namespace FarPoint.Win.Spread
         Public Property UseSmartPrint As Boolean
     End Class
 
+    <Serializable>
     Public Class PrintMargin
         Public Property Top As Integer
         Public Property Bottom As Integer

@@ -14,6 +14,7 @@ Namespace FarPoint.Win
         Empty = 8
     End Enum
 
+    <Serializable>
     Public Class ComplexBorderSide
         Public Sub New(ByVal style As ComplexBorderSideStyle)
             Me.New(style, Color.Black)
@@ -36,6 +37,7 @@ Namespace FarPoint.Win
         Public Property Color As Color
     End Class
 
+    <Serializable>
     Public Class ComplexBorder
         Public Sub New(ByVal all As ComplexBorderSide)
             Me.New(all, all, all, all)
@@ -49,6 +51,7 @@ Namespace FarPoint.Win
         Public Property Bottom As ComplexBorderSide
     End Class
 
+    <Serializable>
     Public Class LineBorder
         Public Sub New(ByVal color As Color)
             Me.New(color, 1, True, True, True, True)
@@ -68,6 +71,7 @@ Namespace FarPoint.Win
         Public Property Bottom As Boolean
     End Class
 
+    <Serializable>
     Public Class EmptyBorder
     End Class
 

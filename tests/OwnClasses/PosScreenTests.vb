@@ -118,4 +118,24 @@ Public Class PosScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The POS main window, made and shown as POSutil.F포스실행 does after its ChkPass, opens with its view: Shown greets on
+    ''' the message line that Load set up. (Load stops after that, at the sale's retail-customer lookup, whose SQL in
+    ''' clsDbDrGurae.GetCommandText names columns no database has; the sales grid stays unbound.)
+    ''' </summary>
+    <Fact>
+    Public Sub POS화면이_열려_인사말을_보인다()
+        ProgramStart.Thrown.Clear()
+        Dim f As New fmDalteVelMain
+        Try
+            f.Show()
+            Application.DoEvents()
+            Assert.True(f.Visible)
+            Assert.NotEqual("", f.lblMsg.Text)
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

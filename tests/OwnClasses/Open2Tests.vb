@@ -1,0 +1,104 @@
+Imports VelnoLia
+
+''' <summary>
+''' The Q&amp;A list (QNAnew) and the goods check-in screen (입출고검수), opened the way the menu opens them
+''' (util.F독립폼관리 with a new window): their Load now reaches its end, and the window layout each
+''' keeps under its settings key comes back when the screen opens again. The paper order prints on a
+''' copy of its sheet.
+''' </summary>
+Public Class Open2Tests
+
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+    End Sub
+
+    Private Shared Function Open(ByVal f As Form) As Form
+        ProgramStart.LogIn()
+        Dim shown As Form = util.F독립폼관리(f, "", False, False)
+        Application.DoEvents()
+        Return shown
+    End Function
+
+    Private Shared Sub Done(ByVal f As Form)
+        f.Close()
+        Application.DoEvents()
+        ProgramStart.LogOut()
+    End Sub
+
+    <Fact>
+    Public Sub 질문목록과_입출고검수가_끝까지_열린다()
+        Dim q As QNAnew = CType(Open(New QNAnew), QNAnew)
+        Try
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.True(q.Visible)
+            ' Load's last steps: the refresh timer runs and every column has its width (30 where none is stored).
+            Assert.True(q.Timer1.Enabled)
+            Assert.Equal(30.0F, q.fpS.Columns(0).Width)
+        Finally
+            Done(q)
+        End Try
+        Dim g As 입출고검수 = CType(Open(New 입출고검수), 입출고검수)
+        Try
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.True(g.Visible)
+            Assert.StartsWith("검수일시: ", g.lb검수일시.Text)
+            Assert.Equal(30.0F, g.lstItem.Columns(0).Width)
+        Finally
+            Done(g)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 닫을때_남긴_열폭과_선택으로_다시_열린다()
+        Dim q As QNAnew = CType(Open(New QNAnew), QNAnew)
+        q.fpS.Columns(2).Width = 80
+        q.ctm질문자메일기억.Checked = True
+        Done(q)
+        q = CType(Open(New QNAnew), QNAnew)
+        Try
+            Assert.Equal(80.0F, q.fpS.Columns(2).Width)
+            Assert.True(q.ctm질문자메일기억.Checked)
+        Finally
+            Done(q)
+        End Try
+
+        Dim g As 입출고검수 = CType(Open(New 입출고검수), 입출고검수)
+        g.lstItem.Columns(1).Width = 75
+        g.ck검수완료숨기기.Checked = True
+        Done(g)
+        g = CType(Open(New 입출고검수), 입출고검수)
+        Try
+            Assert.Equal(75.0F, g.lstItem.Columns(1).Width)
+            Assert.True(g.ck검수완료숨기기.Checked)
+            Assert.Empty(ProgramStart.Thrown)
+        Finally
+            Done(g)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' PaperOrder1510's 인쇄 button fills a PaperOrder and calls its Load and F주문서인쇄: the print window
+    ''' shows a copy of the order sheet (fpUTIL.fpClone), which later edits of the order leave alone.
+    ''' </summary>
+    <Fact>
+    Public Sub 용지주문서_인쇄창은_주문서의_사본을_보인다()
+        Dim o As New PaperOrder
+        o.FpS.Cells(2, 2).Text = "가나상사"
+        o.isPaperOrder1510호출 = True
+        o.Load()
+        Dim printed As FarPoint.Win.Spread.SheetView = Nothing, window As Form = Nothing
+        ProgramStart.Answering(Function(f) TypeOf f Is frmPRINT,
+                               Sub(f)
+                                   printed = CType(f, frmPRINT).fp.Sheets(0)
+                                   window = f
+                                   f.Close()
+                               End Sub,
+                               Sub() o.F주문서인쇄())
+        window.Dispose()
+        o.FpS.Cells(2, 2).Text = "바뀐상호"
+        Assert.Equal("가나상사", printed.Cells(2, 2).Text)
+        Assert.Equal(o.FpS.RowCount, printed.RowCount)
+        o.Dispose()
+    End Sub
+
+End Class

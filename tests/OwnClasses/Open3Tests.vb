@@ -1,0 +1,65 @@
+Imports VelnoLia
+
+''' <summary>
+''' The hold dialog of the POS (fmAsk보류저장), opened as clsPanme.doWait opens it for a slip with rows: its guards
+''' give the value with which its view and its Load run (Ask____.HiddenNames.vb).
+''' </summary>
+Public Class Open3Tests
+
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+    End Sub
+
+    ''' <summary>
+    ''' The dialog shows the slip's customer and totals, shows the keep box only while detail printing is checked, keeps
+    ''' that choice in SetInfo, and answers OK to Enter.
+    ''' </summary>
+    <Fact>
+    Public Sub 보류저장창이_전표합계를_보이고_인쇄선택을_남긴다()
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
+        modCommon.SetInfo = New clsSetInfo
+        Try
+            SetInfo.SujuPrint = False
+            Dim fm As New fmAsk보류저장
+            fm.lblCust.Text = "소매" : fm.lblTotEa.Text = NumStr(2D) : fm.lblTotGum.Text = NumStr(3000D)
+            ProgramStart.Thrown.Clear()
+            ProgramStart.Answering(Function(f) f Is fm,
+                                   Sub()
+                                       Assert.True(fm.Visible)
+                                       Assert.False(fm.ck인쇄보관용.Visible)
+                                       fm.ck내역인쇄.Checked = True
+                                       Assert.True(fm.ck인쇄보관용.Visible)
+                                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(fm, New Object() {New KeyEventArgs(Keys.Enter)})
+                                   End Sub, Sub() fm.ShowDialog())
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal(DialogResult.OK, fm.DialogResult)
+            Assert.StartsWith(SetInfo.SujuName, fm.Text)
+            Assert.Equal("3,000", fm.lblTotGum.Text)
+            Assert.True(New clsSetInfo().SujuPrint)
+            fm.Dispose()
+        Finally
+            If IO.File.Exists(ini) Then IO.File.Delete(ini)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The cash payment as clsPanme.Pay일반현금카드 makes it: the cash taken in gives the change, and closing it leaves
+    ''' both for the caller and shows the change message on the POS message line.
+    ''' </summary>
+    <Fact>
+    Public Sub 현금결재창은_닫을때_받은금액과_거스름돈을_남긴다()
+        modCommon.SetInfo = New clsSetInfo
+        Dim line As New Label
+        modMessage.MakeMessage(line)
+        Using fm As New fmPay(New DataTable, 1000D, clsPanme.ePayKind.현금결재, Nothing, 0D)
+            fm.Show()
+            Application.DoEvents()
+            fm.Controls.Find("tbCashGum", True).Single.Text = "5000"
+            fm.Close()
+            Assert.Equal(5000D, fm.n받은금액)
+            Assert.Equal(4000D, fm.n거스름돈)
+        End Using
+        Assert.NotEqual("", line.Text)
+    End Sub
+
+End Class
