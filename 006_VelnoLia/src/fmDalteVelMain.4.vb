@@ -129,7 +129,7 @@ Partial Public Class fmDalteVelMain
     Private Sub btItemPrev_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btItemPrev품목이전.MouseDown
         If lhy > 1 Then lhy -= 1
         ShowItemPage()
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 
     ''' <summary>
@@ -138,7 +138,7 @@ Partial Public Class fmDalteVelMain
     Private Sub btItemNext_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btItemNext품목다음.MouseDown
         If lhy < ItemPageCount() Then lhy += 1
         ShowItemPage()
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 
 #End Region
@@ -263,13 +263,13 @@ Partial Public Class fmDalteVelMain
     Private Sub btPartPrev_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btPartPrev대분류이전.MouseDown
         If lhx > 1 Then lhx -= 1
         ShowPartPage()
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 
     Private Sub btPartNext_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btPartNext대분류다음.MouseDown
         If lhx < PartPageCount() Then lhx += 1
         ShowPartPage()
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 #End Region
 
@@ -284,7 +284,7 @@ Partial Public Class fmDalteVelMain
         If CType(sender, crystalButton).Value <> "" Then
             lkj(CType(sender, crystalButton).Value)
         End If
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 #End Region
 
@@ -315,7 +315,7 @@ Partial Public Class fmDalteVelMain
             End If
         End If
         ljn()
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 #End Region
 
@@ -329,7 +329,7 @@ Partial Public Class fmDalteVelMain
         btum3.MouseDown, btum2.MouseDown, btum1.MouseDown, btum0.MouseDown
         tbItem.Text &= CType(sender, crystalButton).Name.Replace("bt", "").Replace("umbt", "")
         SendKey("{enter}")
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 
     ''' <summary>
@@ -345,7 +345,7 @@ Partial Public Class fmDalteVelMain
         End If
 
         SendKey("{enter}")
-        InfoMessage = ""
+        InfoMessage = eMsg.공백
     End Sub
 
     ''' <summary>
@@ -383,7 +383,7 @@ Partial Public Class fmDalteVelMain
         If Not mode Then
             If btumBanPum.CaptionText = "판매모드변경" Then
                 lhm.isBanPumMode = True
-                InfoMessage(True, eMsg.판매모드_안내) = ""
+                InfoMessage("", True) = eMsg.판매모드_안내
                 btumBanPum.BottomGreadientColor = Color.Gold
                 btumBanPum.ForeColor = Color.Red
                 btumBanPum.CaptionText = "반품모드변경"
@@ -396,7 +396,7 @@ Partial Public Class fmDalteVelMain
                 lblMode.Text = "반품모드"
                 lblMode.ForeColor = Color.White
                 lblMode.BackColor = Color.Red
-                InfoMessage(True, eMsg.반품모드_안내) = ""
+                InfoMessage("", True) = eMsg.반품모드_안내
 
                 POSutil.POS모드변경(True)
 
