@@ -26,13 +26,6 @@ Public Class TablesTests
         Return f
     End Function
 
-    Private Sub Done(ByVal f As Form)
-        ProgramStart.LogOut()
-        f.Close()
-        f.Dispose()
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>
     ''' XVAT opens on an empty invoice book (계산서대장 has no newest 일자); once the book holds an invoice newer
     ''' than the stored date, reading the list keeps that date and asks whether to run the expanded pass.

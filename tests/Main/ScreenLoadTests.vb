@@ -19,13 +19,6 @@ Public Class ScreenLoadTests
         Return Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType().Name = name)
     End Function
 
-    Private Sub Done(ByVal f As Form)
-        f.Close()
-        f.Dispose()
-        Application.DoEvents()
-        ProgramStart.LogOut()
-    End Sub
-
     ''' <summary>
     ''' IWOLJEGO keeps its window and item-grid column widths under its layout setting: a column the user widened comes
     ''' back at that width when the screen opens again, the others at the 2 it gives an unstored width, and the grid

@@ -19,38 +19,11 @@ Public Class Open2Tests
         Return shown
     End Function
 
-    Private Shared Sub Done(ByVal f As Form)
-        f.Close()
-        Application.DoEvents()
-        ProgramStart.LogOut()
-    End Sub
-
-    <Fact>
-    Public Sub 질문목록과_입출고검수가_끝까지_열린다()
-        Dim q As QNAnew = CType(Open(New QNAnew), QNAnew)
-        Try
-            Assert.Empty(ProgramStart.Thrown)
-            Assert.True(q.Visible)
-            ' Load's last steps: the refresh timer runs and every column has its width (30 where none is stored).
-            Assert.True(q.Timer1.Enabled)
-            Assert.Equal(30.0F, q.fpS.Columns(0).Width)
-        Finally
-            Done(q)
-        End Try
-        Dim g As 입출고검수 = CType(Open(New 입출고검수), 입출고검수)
-        Try
-            Assert.Empty(ProgramStart.Thrown)
-            Assert.True(g.Visible)
-            Assert.StartsWith("검수일시: ", g.lb검수일시.Text)
-            Assert.Equal(30.0F, g.lstItem.Columns(0).Width)
-        Finally
-            Done(g)
-        End Try
-    End Sub
-
     <Fact>
     Public Sub 닫을때_남긴_열폭과_선택으로_다시_열린다()
         Dim q As QNAnew = CType(Open(New QNAnew), QNAnew)
+        Assert.Empty(ProgramStart.Thrown)
+        Assert.True(q.Timer1.Enabled) ' Load's last step
         q.fpS.Columns(2).Width = 80
         q.ctm질문자메일기억.Checked = True
         Done(q)
@@ -63,6 +36,8 @@ Public Class Open2Tests
         End Try
 
         Dim g As 입출고검수 = CType(Open(New 입출고검수), 입출고검수)
+        Assert.Empty(ProgramStart.Thrown)
+        Assert.StartsWith("검수일시: ", g.lb검수일시.Text) ' Load's last step
         g.lstItem.Columns(1).Width = 75
         g.ck검수완료숨기기.Checked = True
         Done(g)

@@ -103,6 +103,14 @@ Friend Module ProgramStart
         config.xID = CStr(savedUser(0)) : config.xPassLevel = CStr(savedUser(1)) : util.cfg("FORM", savedUser(2))
     End Sub
 
+    ''' <summary>Closes a screen a test opened as the logged-in user, and logs out.</summary>
+    Friend Sub Done(ByVal f As Form)
+        f.Close()
+        f.Dispose()
+        Application.DoEvents()
+        LogOut()
+    End Sub
+
     ''' <summary>Runs one statement of a test's own data on a database; a SELECT answers its first value.</summary>
     Friend Function Run(ByVal connStr As String, ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Using conn As New OleDbConnection(connStr)
