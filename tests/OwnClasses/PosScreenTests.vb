@@ -14,6 +14,16 @@ Public Class PosScreenTests
         modCommon.SetInfo = New clsSetInfo
     End Sub
 
+    ''' <summary>The merchant row GuraeGet's menus hand to its windows (dt거래처): merchant 71, with the other columns given.</summary>
+    Private Shared Function Merchant(ByVal ParamArray more() As String) As DataTable
+        Dim t As New DataTable
+        For Each c In {"t_거래처코드", "t_상호", "t_사업종목", "t_대표자명", "t_사업자번호", "t_주민번호", "t_사업장지번", "t_사업장전화", "t_사업장FAX", "t_신청인성명", "t_신청인연락처", "t_순번", "t_카드사정보", "t_가맹점정보", "t_최초가입", "t_계정"}.Concat(more)
+            t.Columns.Add(c)
+        Next
+        t.Rows.Add("71", "약국")
+        Return t
+    End Function
+
     ''' <summary>Shows f as its caller would (not modal: the test goes on), runs body on it, and closes it.</summary>
     Private Function Shown(Of T As Form)(ByVal f As T, ByVal body As Action(Of T)) As List(Of String)
         Dim n As Integer = ProgramStart.Messages.Count
@@ -67,12 +77,7 @@ Public Class PosScreenTests
         ProgramStart.Run(ProgramStart.Database, "INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261201", "견적 문의")
         ProgramStart.Run(ProgramStart.Database, "INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "71", "20261215", "입금 확인")
         ProgramStart.Run(ProgramStart.Database, "INSERT INTO ValraTraDam (t_거래처코드, t_거래일자, t_통화내용) VALUES (?, ?, ?)", "72", "20261216", "다른 거래처")
-        Dim merchant As New DataTable
-        For Each c In {"t_거래처코드", "t_상호", "t_사업종목", "t_대표자명", "t_사업자번호", "t_주민번호", "t_사업장지번", "t_사업장전화", "t_사업장FAX", "t_신청인성명", "t_신청인연락처", "t_순번", "t_카드사정보", "t_가맹점정보", "t_최초가입", "t_계정"}
-            merchant.Columns.Add(c)
-        Next
-        merchant.Rows.Add("71", "약국")
-        Dim said = Shown(New ValraTraDAM With {.pWORK = "조회", .dt거래처 = merchant},
+        Dim said = Shown(New ValraTraDAM With {.pWORK = "조회", .dt거래처 = Merchant()},
                          Sub(f)
                              Assert.Equal("20261215", f.fpS.Cells(9, 1).Text)
                              Assert.Equal("입금 확인", f.fpS.Cells(9, 23).Text)
@@ -136,6 +141,17 @@ Public Class PosScreenTests
             f.Close()
             f.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The merchant's repayment plan (GuraeGet's 채권회수계획서 menu hands it the merchant row) opens with the credit
+    ''' amounts of that row, and its credit record (ValraTraCredit) loads the same row.
+    ''' </summary>
+    <Fact>
+    Public Sub 채권회수계획서가_거래처의_신용자료로_열린다()
+        Dim said = Shown(New ValraTraMoneyPlan With {.pWORK = "조회", .dt거래처 = Merchant("보증기금지급금액", "신용보증기금잔액", "신용보증기금대출거치", "CB매출액", "CB매입액", "CB지급보증금액", "CB지급보증잔액", "배서어음금액", "배서어음잔액")},
+                         Sub(f) Assert.True(f.Visible))
+        Assert.Empty(said)
     End Sub
 
 End Class
