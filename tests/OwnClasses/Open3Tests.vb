@@ -23,16 +23,14 @@ Public Class Open3Tests
             Dim fm As New fmAsk보류저장
             fm.lblCust.Text = "소매" : fm.lblTotEa.Text = NumStr(2D) : fm.lblTotGum.Text = NumStr(3000D)
             ProgramStart.Thrown.Clear()
-            ProgramStart.Answering(Function(f) f Is fm,
-                                   Sub()
-                                       Assert.True(fm.Visible)
-                                       Assert.False(fm.ck인쇄보관용.Visible)
-                                       fm.ck내역인쇄.Checked = True
-                                       Assert.True(fm.ck인쇄보관용.Visible)
-                                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(fm, New Object() {New KeyEventArgs(Keys.Enter)})
-                                   End Sub, Sub() fm.ShowDialog())
+            Dim answer = ProgramStart.AnswerDialog(fm, Keys.Enter, Sub()
+                                                                       Assert.True(fm.Visible)
+                                                                       Assert.False(fm.ck인쇄보관용.Visible)
+                                                                       fm.ck내역인쇄.Checked = True
+                                                                       Assert.True(fm.ck인쇄보관용.Visible)
+                                                                   End Sub)
             Assert.Empty(ProgramStart.Thrown)
-            Assert.Equal(DialogResult.OK, fm.DialogResult)
+            Assert.Equal(DialogResult.OK, answer)
             Assert.StartsWith(SetInfo.SujuName, fm.Text)
             Assert.Equal("3,000", fm.lblTotGum.Text)
             Assert.True(New clsSetInfo().SujuPrint)

@@ -16,17 +16,6 @@ Public Class OwnClassesTests
         Return CType(f.Controls.Find(name, True).Single, T)
     End Function
 
-    ''' <summary>Shows f modally as the POS code does and, once it is up and no message box is over it, runs act and presses key on it.</summary>
-    Private Shared Function AnswerDialog(ByVal f As Form, ByVal key As Keys, Optional ByVal act As Action = Nothing) As DialogResult
-        Dim result As DialogResult
-        ProgramStart.Answering(Function(o) o Is f,
-                               Sub()
-                                   If act IsNot Nothing Then act()
-                                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {New KeyEventArgs(key)})
-                               End Sub, Sub() result = f.ShowDialog())
-        Return result
-    End Function
-
     Private Shared Function Press(ByVal box As Control, ByVal c As Char) As Boolean
         Dim e As New KeyPressEventArgs(c)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, New Object() {e})

@@ -84,6 +84,17 @@ Friend Module ProgramStart
         End Try
     End Sub
 
+    ''' <summary>Shows f modally as the POS code does and, once it is up and no message box is over it, runs act and presses key on it.</summary>
+    Friend Function AnswerDialog(ByVal f As Form, ByVal key As Keys, Optional ByVal act As Action = Nothing) As DialogResult
+        Dim result As DialogResult
+        Answering(Function(o) o Is f,
+                  Sub()
+                      If act IsNot Nothing Then act()
+                      GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {New KeyEventArgs(key)})
+                  End Sub, Sub() result = f.ShowDialog())
+        Return result
+    End Function
+
     Private savedUser() As Object
 
     ''' <summary>
