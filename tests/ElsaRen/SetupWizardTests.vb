@@ -94,14 +94,20 @@ Public Class SetupWizardTests
     End Sub
 
     ''' <summary>
-    ''' The demo install, page by page, up to "설치시작": the install step unpacks the program and its database
-    ''' (dr.mdb) from the install archive LormeLia.zip next to the setup, which is not here, so it says so, goes
-    ''' back to the summary page and leaves no database and no settings file behind.
+    ''' The demo install, page by page as the user clicks it, into the folder picked with "설치자료위치변경": "설치시작"
+    ''' unpacks the program and its database (dr.mdb) from the install archive LormeLia.zip beside the setup (the build
+    ''' makes it), makes the year tables up to this year, writes the settings (DRW.INI, STARTYEAR) and the desktop
+    ''' shortcut to the program, and ends on the last page.
     ''' </summary>
     <Fact>
-    Public Sub 설치시작은_설치압축파일이_없으면_요약쪽으로_돌아간다()
+    Public Sub 체험판설치는_프로그램과_자료를_풀고_마지막쪽에서_끝난다()
+        Dim 바로가기 As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "경영박사 라이트 체험판.lnk")
+        Dim 있던바로가기 As Boolean = File.Exists(바로가기)
         마법사로(
             Sub(w, btNext)
+                ' The setup's own folder (F실행폴더, the one ElsaRen.exe starts from) is its build output, not the test host's.
+                GetType(ElsaRen.SetupWizard).GetField("F실행폴더", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(w,
+                    Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "003_ElsaRen", "src", "bin", "Debug", "net48")) & Path.DirectorySeparatorChar)
                 w.btnDemo.PerformClick()
                 w.rd동의함.Checked = True
                 btNext.PerformClick()
@@ -109,15 +115,25 @@ Public Class SetupWizardTests
                 w.rdLite.Checked = True
                 btNext.PerformClick()
                 Assert.Equal(9, w.WizardControl1.SelectedPageIndex)
-                ' The folder the user picks with "설치자료위치변경" (the C:\DrNet\ default is no folder here).
                 w.lb설치폴더.Text = 폴더
                 w.lbMDB폴더.Text = 폴더
                 btNext.PerformClick()
-                Assert.Equal(9, w.WizardControl1.SelectedPageIndex)
-                Assert.Single(메시지)
-                Assert.EndsWith("LormeLia.zip없습니다", 메시지(0))
-                Assert.Empty(Directory.GetFiles(폴더))
+                Assert.Equal(11, w.WizardControl1.SelectedPageIndex)
+                Assert.Empty(메시지)
+                Assert.True(File.Exists(폴더 & "DrNet.exe"))
+                Assert.Contains("XDB=MDB", File.ReadAllLines(폴더 & "DRW.INI"))
+                Dim db As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & 폴더 & "DR.mdb"
+                Assert.Equal("2000", ProgramStart.Run(db, "SELECT data FROM sqCFGSV WHERE field=?", "STARTYEAR"))
+                Using conn As New OleDbConnection(db)
+                    conn.Open()
+                    Dim names = conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, Nothing).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(2))).ToList
+                    For Each t In {"MISU", "SA", "ACC", "IL", "IT", "ITN"}
+                        Assert.Contains(t & Format(Now, "yy"), names)
+                    Next
+                End Using
+                Assert.True(File.Exists(바로가기))
             End Sub)
+        If Not 있던바로가기 Then File.Delete(바로가기)
     End Sub
 
     ''' <summary>
