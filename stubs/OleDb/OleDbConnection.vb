@@ -125,7 +125,7 @@ Namespace Global.System.Data.OleDb
                 Dim dir As String = If(cur = "", ".", cur)
                 Dim found As String = Nothing
                 If parts(i) <> "." AndAlso parts(i) <> ".." AndAlso Directory.Exists(dir) Then
-                    ' The entries' own names decide (File.Exists would match any case under MONO_IOMAP).
+                    ' The entries' own names decide: the exact name first, else one that differs only in case (Mono's File.Exists matches the exact name only, MONO_IOMAP or not).
                     For Each e In Directory.GetFileSystemEntries(dir)
                         Dim n As String = Path.GetFileName(e)
                         If n = parts(i) Then found = n : Exit For
