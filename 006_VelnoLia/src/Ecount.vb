@@ -23,8 +23,8 @@ Partial Public Class ILMAIN
     ''' wna and wnb are always handed to m삭제취소종료처리 together and then replaced together; wna's count
     ''' decides whether the undo-delete menu is offered.
     ''' </summary>
-    Private wna As System.Collections.ArrayList
-    Private wnb As System.Collections.ArrayList
+    Private wna As New System.Collections.ArrayList
+    Private wnb As New System.Collections.ArrayList
 #Region " Windows Form Designer generated code "
 
 	Friend WithEvents tb거래처 As System.Windows.Forms.TextBox
@@ -91,9 +91,9 @@ Partial Public Class ILMAIN
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871696), True, True) And ASCAN(New Integer() {7, 8, 9, 10}, col구분) = -1
                     m계산서폭이()
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871704), True, True)
-                    m품명폭이()
+                    wpq()
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871712), True, True)
-                    m거래처폭이()
+                    wps()
             End Select
         Else
             ' In both odd-row columns, isACC(col구분) picks the invoice action (print or zero rate)
@@ -159,7 +159,7 @@ Partial Public Class ILMAIN
     ''' Each flag is cleared in the same tick it is handled, so each action runs once per request,
     ''' in this order: edit mode, then focus, then the calendar.
     ''' </summary>
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick, Timer1.Tick
         If wln Then
             fp.EditMode = True
             wln = False

@@ -543,7 +543,6 @@ Partial Public Class ILMAIN
         If wof() = 0 Then Exit Sub
         Dim r() As Integer = F범위(a)
         If MsgBox("선택된 행을 삭제하시겠습니까?", MsgBoxStyle.YesNo, "확인") = MsgBoxResult.No Then Exit Sub
-        If wna Is Nothing Then wna = New ArrayList : wnb = New ArrayList
         For mR As Integer = r(1) To r(0) Step -1
             wna.Add(F행자료(L1(mR), False))
             wnb.Add(F행자료(L2(mR), False))

@@ -46,22 +46,46 @@ Partial Public Class ILMAIN
         Return tb거래처.Text.Trim <> ""
     End Function
 
+    ''' <summary>
+    ''' Puts entries into the grid, one row array per entry for its first sheet row (lines) and its second
+    ''' (values): "Copy" above the selected line, "Copy2" below it. With b the arrays are the cell values
+    ''' ctm삭제_Click kept, last removed first, so each goes in at the same line; else the copy buffer's
+    ''' texts, in their order.
+    ''' </summary>
+    Private Sub wql(ByVal lines As ArrayList, ByVal values As ArrayList, ByVal mode As String, ByVal b As Boolean)
+        If lines Is Nothing OrElse lines.Count = 0 Then Exit Sub
+        Dim n As Integer = woe(fpS.ActiveRowIndex) + IIf(mode = "Copy2", 1, 0)
+        For j As Integer = 0 To lines.Count - 1
+            Dim r As Integer = L1(n + IIf(b, 0, j))
+            fpS.AddRows(r, 2)
+            For k As Integer = 0 To fpS.ColumnCount - 1
+                If b Then fpS.Cells(r, k).Value = lines(j)(k) : fpS.Cells(r + 1, k).Value = values(j)(k) Else fpS.Cells(r, k).Text = lines(j)(k) : fpS.Cells(r + 1, k).Text = values(j)(k)
+            Next
+        Next
+        Dim cn As New OleDbConnection(config.ConnStr)
+        cn.Open()
+        wno(cn, n, -1, False)
+        cn.Close()
+        wmh.SCR_SUM전체재계산() : wnl()
+        wlk = True
+        woi(n)
+    End Sub
+
+    ''' <summary>
+    ''' The undo of the deletes: the entries they kept go back above the active line, where the last
+    ''' delete left it.
+    ''' </summary>
+    Private Sub m삭제취소종료처리(ByVal lines As ArrayList, ByVal values As ArrayList, ByVal mode As String, ByVal b As Boolean)
+        wql(lines, values, mode, b)
+    End Sub
+
     ' Smallest bodies (nothing at the call sites says more): see the report.
     Private Function F거래처선택그리드(ByVal DB As OleDbConnection, ByVal b As Boolean) As Boolean
         Return True
     End Function
-    Private Sub wql(ByVal lines As ArrayList, ByVal values As ArrayList, ByVal mode As String, ByVal b As Boolean)
-    End Sub
-    Private Sub m삭제취소종료처리(ByVal lines As ArrayList, ByVal values As ArrayList, ByVal mode As String, ByVal b As Boolean)
-        wql(lines, values, mode, b)
-    End Sub
     Private Sub m결과줄()
     End Sub
     Private Sub m계산서폭이()
-    End Sub
-    Private Sub m품명폭이()
-    End Sub
-    Private Sub m거래처폭이()
     End Sub
     Private Sub m계산서출력()
     End Sub

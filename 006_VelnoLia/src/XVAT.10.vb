@@ -329,7 +329,7 @@ Partial Public Class XVAT
         End If
 
         CMD.Parameters("@INVCMD_PNCODE").Value = util.STRT(FpS매출.Cells(2, 4).Text, "-", "")          '주민번호
-        CMD.Parameters("@INVCMD_INVAMDKEY").Value = tb당초승인번호.Text.Trim
+        If avjy = True Then CMD.Parameters("@INVCMD_INVAMDKEY").Value = tb당초승인번호.Text.Trim
 
         ' avis "5" or "6" inserts a new INVCMD row. Any other value updates the record whose key
         ' sits in the grid's active row.
@@ -401,7 +401,7 @@ Partial Public Class XVAT
 
         ' A failed execute shows the exception text and the method carries on to the steps below.
         Try
-            CMD.ExecuteNonQuery()
+            avlk = CMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -12,6 +12,10 @@ Partial Public Class XVAT
     ''' Set when the editing sheet holds changes not yet saved.
     ''' </summary>
     Private isDirty As Boolean
+    ''' <summary>
+    ''' Rows the last save's statement (avlg) stored.
+    ''' </summary>
+    Private avlk As Integer
 
     ''' <summary>
     ''' Opens cn (isOpen True) or closes it (False) when it is not already in that state.
@@ -39,8 +43,17 @@ Partial Public Class XVAT
     End Function
 
     ''' <summary>
+    ''' Saves the invoice on the entry sheet as bt저장 does (avlg) and answers how many rows that save
+    ''' stored: 0 when one of its checks stopped it or its statement failed.
+    ''' </summary>
+    Private Function mu전자계산서인증관련저장() As Integer
+        avlk = 0 : avlg()
+        Return avlk
+    End Function
+
+    ''' <summary>
     ''' Steps of the tax-invoice screen whose bodies are not in the sources. They keep the callers'
-    ''' contracts (checks answer False, the save answers row -1) and do nothing else.
+    ''' contracts (checks answer False) and do nothing else.
     ''' </summary>
     Private Sub F입력설정(ByVal isOn As Boolean)
     End Sub
@@ -59,9 +72,6 @@ Partial Public Class XVAT
     End Sub
     Private Sub mu복수공급자선택(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
-    Private Function mu전자계산서인증관련저장() As Integer
-        Return -1
-    End Function
     Private Sub cm조회()
     End Sub
     Private Sub mu전자계산서확인()
@@ -83,8 +93,6 @@ Partial Public Class XVAT
     Private Sub avon(ByVal nRow As Integer, ByVal nCol As Integer)
     End Sub
     Private Sub sum_fpS(ByVal fpS As FarPoint.Win.Spread.SheetView)
-    End Sub
-    Private Sub avkr(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
     Private Sub avkg()
     End Sub

@@ -28,13 +28,13 @@ Partial Public Class XVAT
 
     ''' <summary>
     ''' Runs only while avjx holds text. It selects the first sort option, puts avjx in the search
-    ''' box and runs avkr. It then clears avjx, so the search happens once per value.
+    ''' box and runs the search (A라인찾기). It then clears avjx, so the search happens once per value.
     ''' </summary>
     Private Sub avkb(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If avjx <> "" Then
             cb정렬.SelectedIndex = 0
             tb검색.Text = avjx
-            avkr(New Object, New System.EventArgs)
+            A라인찾기(New Object, New System.EventArgs)
             avjx = ""
         End If
     End Sub
