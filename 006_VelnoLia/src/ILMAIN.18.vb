@@ -16,7 +16,7 @@ Partial Public Class ILMAIN
     ''' wqh reads wmc(j)(k) and wmd(j)(k) for every k below fpS.ColumnCount. Each entry must
     ''' therefore be indexable that far, and wmd must have at least as many entries as wmc.
     ''' </summary>
-    Private wmc, wmd As ArrayList
+    Private wmc As New ArrayList, wmd As New ArrayList
     ''' <summary>
     ''' Rebuilds quantity, price, supply amount and VAT for the active record. It starts from the
     ''' cell values, looks up the purchase source from the site or customer, and sends everything
