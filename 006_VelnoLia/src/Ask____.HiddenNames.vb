@@ -2,17 +2,13 @@
 Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Class fmAsk보류저장
-    ''' <summary>
-    ''' The guards of this dialog stand before its view and its Load (If Not … Then Exit Sub): they give the value with
-    ''' which that code runs.
-    ''' </summary>
     Private NotInheritable Class acVBHelper
         Public NotInheritable Class enOkNhWuVuCNOPbMVj
             Public Shared Function eaFkVdCf4(ByVal n As Long) As String
                 Return HiddenRuntime.eaFkVdCf4(n)
             End Function
             Public Shared Function e6EgGHlmH(ByVal n As Integer) As Boolean
-                Return Not HiddenRuntime.e6EgGHlmH(n)
+                Return HiddenRuntime.e6EgGHlmH(n)
             End Function
         End Class
     End Class

@@ -6,11 +6,11 @@ Partial Class BARCODE
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Private Shared Function ifP(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Private NotInheritable Class Functions
         Public Shared Function 잠금처리(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
     Private Shared ReadOnly CN_거래구분 As String = HiddenRuntime.eaFkVdCf4("CN_거래구분")

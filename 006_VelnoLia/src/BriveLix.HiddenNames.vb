@@ -10,7 +10,7 @@ Partial Class BriveLix
     End Function
     Private NotInheritable Class 프로그램정보
         Public Shared Function 권한부여(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
         Public Shared Function SQLTEXT(ByVal n As Integer) As String
             Return HiddenRuntime.eaFkVdCf4(n)

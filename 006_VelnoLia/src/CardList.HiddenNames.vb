@@ -3,6 +3,6 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Class CardList
     Private Shared Function FirstCheck(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
 End Class

@@ -14,7 +14,7 @@ Partial Class CustTeltaDex
     End Class
     Private NotInheritable Class UT1
         Public Shared Function ACCESS_CHECK(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
     Private Shared Function X권한확인(ByVal n As Integer) As Boolean
@@ -23,11 +23,11 @@ Partial Class CustTeltaDex
     Private Shared Function X자동개인3(ByVal n As Integer) As Boolean
         Return HiddenRuntime.e6EgGHlmH(n)
     End Function
-    ' Access checks under the names ctg and ctmJavaCheck use; like the runtime's guards they stop nothing.
+    ' Access checks under the names ctg and ctmJavaCheck use: the runtime's guard (1 for True).
     Private Shared Function pker(ByVal key As String) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(CInt(key))
+        Return HiddenRuntime.e6EgGHlmH(CInt(key))
     End Function
     Private Shared Function pkerCheck(ByVal n As Integer) As Integer
-        Return If(HiddenRuntime.e6EgGHlmH(n), 0, 1)
+        Return If(HiddenRuntime.e6EgGHlmH(n), 1, 0)
     End Function
 End Class

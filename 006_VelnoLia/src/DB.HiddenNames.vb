@@ -12,7 +12,7 @@ Partial Class DB등록
     End Class
     Private NotInheritable Class 주로컬데이타베이스관리
         Public Shared Function 점검(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
 End Class

@@ -3,6 +3,6 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Class DEPART
     Private Shared Function CheckGrant(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
 End Class

@@ -6,7 +6,7 @@ Partial Class DeskTop
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Private Shared Function DupCheck(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Private Shared ReadOnly GL_pgDeskTopName As String = HiddenRuntime.eaFkVdCf4("GL_pgDeskTopName")
     Private Shared ReadOnly GL_runTitle As String = HiddenRuntime.eaFkVdCf4("GL_runTitle")

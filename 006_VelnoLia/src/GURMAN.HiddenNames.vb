@@ -7,7 +7,7 @@ Partial Class GURMAN
     End Function
     Private Shared ReadOnly aGURMANid As String = HiddenRuntime.eaFkVdCf4("aGURMANid")
     Private Shared ReadOnly F3으로설정 As String = HiddenRuntime.eaFkVdCf4("F3으로설정")
-    ' The guard vaj asks before adding the totals row; like the runtime's guards it stops nothing.
+    ' The guard vaj asks before adding the totals row.
     Private NotInheritable Class d8
         Public Shared Function d8984() As Boolean
             Return HiddenRuntime.e6EgGHlmH(8984)

@@ -3,7 +3,7 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Class GURMULTI
     Private Shared Function MP_Check(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Private Shared ReadOnly doc_SGONGS As String = HiddenRuntime.eaFkVdCf4("doc_SGONGS")
     Private Shared ReadOnly doc_SGONG1 As String = HiddenRuntime.eaFkVdCf4("doc_SGONG1")

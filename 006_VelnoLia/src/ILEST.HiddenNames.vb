@@ -9,10 +9,10 @@ Partial Class ILEST
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Private Shared Function U(ByVal n As Integer) As Object
-        Return HiddenRuntime.TextOrGuard(n, 9672, True)
+        Return HiddenRuntime.TextOrGuard(n, 9672)
     End Function
     Private Shared Function d6(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Private ReadOnly mgum As String = HiddenRuntime.eaFkVdCf4("mgum")
     Private ReadOnly 정보읽기_양식지_행열 As String = HiddenRuntime.eaFkVdCf4("정보읽기_양식지_행열")

@@ -6,10 +6,10 @@ Partial Class J_CustTeltaDex
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Private Shared Function EnAdCode(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Private Shared Function drControl(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Private Shared Function drno(ByVal key As String) As String
         Return HiddenRuntime.eaFkVdCf4(key)

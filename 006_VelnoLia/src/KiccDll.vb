@@ -177,7 +177,7 @@ Module KiccDLL
     ' permission checks (HiddenStrings.Names).
     Private NotInheritable Class 권한
         Public Shared Function 자격확인(ByVal n As Integer) As Boolean
-            Return Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(n)
+            Return ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(n)
         End Function
     End Class
 

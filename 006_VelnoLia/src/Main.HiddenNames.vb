@@ -10,7 +10,7 @@ Partial Class Main
             Return HiddenRuntime.eaFkVdCf4(n)
         End Function
         Public Shared Function Check(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
     Private ReadOnly xFN값 As String = HiddenRuntime.eaFkVdCf4("xFN값")

@@ -3,11 +3,11 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Class MainMdi
     Private Shared Function DrCode(ByVal n As Integer) As Object
-        Return HiddenRuntime.TextOrGuard(n, 14468, True)
+        Return HiddenRuntime.TextOrGuard(n, 14468)
     End Function
     Private NotInheritable Class Licence
         Public Shared Function sCQ(ByVal n As Integer) As Object
-            Return HiddenRuntime.TextOrGuard(n, 102000, True)
+            Return HiddenRuntime.TextOrGuard(n, 102000)
         End Function
     End Class
     Private ReadOnly kp3STX As String = HiddenRuntime.eaFkVdCf4("kp3STX")

@@ -4,7 +4,7 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 Partial Class frm최근거래가격표
     Private NotInheritable Class Etc
         Public Shared Function dncox(ByVal n As Integer) As Object
-            Return HiddenRuntime.TextOrGuard(n, 8244, False)
+            Return HiddenRuntime.TextOrGuard(n, 8244)
         End Function
     End Class
     ''' <summary>

@@ -6,6 +6,6 @@ Partial Class fmAskPrtRecieptWin
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Private Shared Function NI(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
 End Class

@@ -4,7 +4,7 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 Partial Class frmMisu_Web
     Private NotInheritable Class meChkSum
         Public Shared Function pr1(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
     Private NotInheritable Class meEnd

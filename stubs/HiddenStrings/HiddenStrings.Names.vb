@@ -1,6 +1,6 @@
 ' The hidden-string runtime (HiddenStrings.vb) under the other names that callers use, one scheme per class or
-' file. Each forwards to the runtime: text gives its marker, a guard gives the value with which most of its
-' callers go on ("Not" where they go on when it is True). Nothing here decodes anything.
+' file. Each forwards to the runtime as it is: text gives its marker, a guard the runtime's answer for its number.
+' Nothing here decodes anything.
 Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Public NotInheritable Class EncodedStrings
@@ -14,7 +14,7 @@ Public NotInheritable Class EncodedStrings
         Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Public Shared Function Check(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
 End Class
 
@@ -23,7 +23,7 @@ Public NotInheritable Class Language
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Public Shared Function ing(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
 End Class
 
@@ -38,13 +38,13 @@ Public NotInheritable Class ProtectedStrings
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Public Shared Function IsSet(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Public Shared Function IsSkipped(ByVal n As Integer) As Boolean
         Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Public Shared Function Verify(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Public NotInheritable Class Store
         Public Shared Function GetText(ByVal n As Integer) As String
@@ -68,7 +68,7 @@ Public NotInheritable Class StringVault
             Return HiddenRuntime.eaFkVdCf4(n)
         End Function
         Public Shared Function IsReady(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
     Public NotInheritable Class Table
@@ -92,10 +92,10 @@ Public NotInheritable Class StringTable
         Return HiddenRuntime.eaFkVdCf4(n)
     End Function
     Public Shared Function Check(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
     Public Shared Function Save_log_Dic(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
 End Class
 
@@ -163,7 +163,7 @@ Public NotInheritable Class AppCommonStrings
             Return HiddenRuntime.eaFkVdCf4(n)
         End Function
         Public Shared Function Check(ByVal n As Integer) As Boolean
-            Return Not HiddenRuntime.e6EgGHlmH(n)
+            Return HiddenRuntime.e6EgGHlmH(n)
         End Function
     End Class
 End Class
@@ -194,7 +194,7 @@ Public NotInheritable Class SParc
                 Return HiddenRuntime.eaFkVdCf4(n)
             End Function
             Public Shared Function IsAllow(ByVal n As Integer) As Boolean
-                Return Not HiddenRuntime.e6EgGHlmH(n)
+                Return HiddenRuntime.e6EgGHlmH(n)
             End Function
         End Class
     End Class
@@ -210,7 +210,7 @@ End Class
 
 Public NotInheritable Class RuntimeConstants
     Public Shared Function GetBoolean(ByVal n As Integer) As Boolean
-        Return Not HiddenRuntime.e6EgGHlmH(n)
+        Return HiddenRuntime.e6EgGHlmH(n)
     End Function
 End Class
 

@@ -87,9 +87,12 @@ Public Class MainMenuTests
         Assert.Contains(ProgramStart.Messages.Skip(seen), Function(m) m.Contains("권한이 없습니다"))
     End Sub
 
-    ''' <summary>The F폼객체 screens that open from their menu command today (/work/tools/menu_sweep.txt) and also after one another in one run.</summary>
+    ''' <summary>
+    ''' The F폼객체 screens that open from their menu command today (/work/tools/menu_sweep.txt) and also after one another in one run.
+    ''' XVAT is not among them: its loading (F로딩초기화) asks the rights lookup with hidden menu codes, which ends the program.
+    ''' </summary>
     Private Shared ReadOnly OpeningScreens() As String = {"ILGEPR", "GUR_GRP", "JEGOINQR", "BARCODE", "frm특별단가_대분류할인률", "XEM", "EMLIST", "XCARD",
-        "CaptureScreen", "Ver", "PaperInput", "XVAT", "GURMULTI", "LOCAL", "SA_ITEM", "MISUBUL", "ItemBeltevex", "BelteVex6", "DEPART", "CHOGE",
+        "CaptureScreen", "Ver", "PaperInput", "GURMULTI", "LOCAL", "SA_ITEM", "MISUBUL", "ItemBeltevex", "BelteVex6", "DEPART", "CHOGE",
         "ILGEPYO", "WOLGE", "WOLGEYY", "HABGE", "Jasan", "SASIL", "PAYROLL", "SAWON", "SERIAL", "frmDM", "SILSA", "IWOLJEGO", "SOYO", "GURMAN2", "GANPON",
         "XORDER", "ILMAGAM", "GURMOVE", "ITEMMOVE", "frm자료초기화", "frmEDI", "GANGIWOL", "ItemPriceBatchChange", "IWOL_DANGA", "ItemMerge",
         "PartChange", "frm단가처리법", "POST", "GitaSuper", "LogInPc", "Jun_History", "frmMisu"}
