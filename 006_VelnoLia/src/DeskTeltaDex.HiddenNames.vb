@@ -6,7 +6,7 @@ Partial Class DeskTeltaDex
         Inherits HiddenRuntime
     End Class
     Private Shared Function sa(ByVal key As String) As Boolean
-        Return False
+        Return HiddenRuntime.e6EgGHlmH(key)
     End Function
     ' Column names, keys and SQL pieces of the collection tables, held as hidden text.
     Private Shared ReadOnly ERP_CO_NAME As String = HiddenRuntime.eaFkVdCf4("ERP_CO_NAME")

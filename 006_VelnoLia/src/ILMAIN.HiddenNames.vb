@@ -16,7 +16,7 @@ Partial Class ILMAIN
         End Class
     End Class
     Private Shared Function en(ByVal key As String) As Boolean
-        Return True
+        Return HiddenRuntime.e6EgGHlmH(key)
     End Function
     Private NotInheritable Class Col1
         Public Shared ReadOnly 구좌1 As String = HiddenRuntime.eaFkVdCf4("Col1.구좌1")

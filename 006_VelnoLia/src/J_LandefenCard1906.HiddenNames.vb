@@ -17,7 +17,7 @@ Partial Class J_LandefenCard1906
         End Function
     End Class
     Private Shared Function en(ByVal key As String) As Boolean
-        Return False
+        Return HiddenRuntime.e6EgGHlmH(key)
     End Function
     ' Column and parameter names of the card tables, held as hidden text.
     Private NotInheritable Class mi

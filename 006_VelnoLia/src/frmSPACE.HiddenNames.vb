@@ -45,9 +45,9 @@ Partial Class frmSPACE
         Public Shared ReadOnly m_vb_yFxE8fKxYRL2 As String = HiddenRuntime.eaFkVdCf4("Tx.m_vb_yFxE8fKxYRL2")
         Public Shared ReadOnly m_vb_yff9MYquYiVr As String = HiddenRuntime.eaFkVdCf4("Tx.m_vb_yff9MYquYiVr")
         Public Shared ReadOnly m_vb_zKPJ8NwUAvZU As String = HiddenRuntime.eaFkVdCf4("Tx.m_vb_zKPJ8NwUAvZU")
-        ' A guard on hidden text: like HiddenRuntime.e6EgGHlmH it answers False.
+        ' A guard named by hidden text: the runtime's guard by key.
         Public Shared Function Usefflock(ByVal key As String) As Boolean
-            Return False
+            Return HiddenRuntime.e6EgGHlmH(key)
         End Function
     End Class
     Private NotInheritable Class DB

@@ -4,7 +4,8 @@
 ' its number, the value with which the code behind that guard runs as its call site is written. The sites go both
 ' ways: "If g Then Exit Sub" and an empty "If g Then" with the code under Else run their code on False; "If g Then"
 ' with the code in it, "If Not g Then Return", "If g = False Then Return" and "If g AndAlso ..." run it on True.
-' So the numbers in RunOnTrue, read site by site from the program's own calls, answer True, all others False.
+' So the numbers in RunOnTrue (and the keys in RunOnTrueKeys), read site by site from the program's own calls, answer
+' True, all others False.
 ' The licence guard 10564 (Initial.ReadKeyLock) answers False, so the licence check runs; no number answers a value
 ' that skips or passes a licence, key-lock, trial or expiry check. What a hidden string stops stays stopped.
 Namespace Global.ed6Ijd6V48tSg9p6EG
@@ -44,6 +45,15 @@ Namespace Global.ed6Ijd6V48tSg9p6EG
             18292, 18296, 19504, 19508, 19572, 19756, 20244, 20540, 20544, 20764, 20816, 20820, 20824,
             20828, 21056, 21060, 21072, 21076, 21080, 21084, 21088, 21092, 21096, 21432, 21444, 21448,
             21452, 21464, 102000, 177418, 102431108}
+
+        ' A few callers name their guard by a key instead of a number: the same rule, by key. The key "" (lost at its
+        ' sites) answers False.
+        Public Shared Function e6EgGHlmH(ByVal key As String) As Boolean
+            Return RunOnTrueKeys.Contains(key)
+        End Function
+
+        Private Shared ReadOnly RunOnTrueKeys As New System.Collections.Generic.HashSet(Of String) From {
+            "8pOAumtjfrxFx3", "8pOAumtjfrxFx4", "8pOAumtjfrxFx5", "cuhFpzpqlxmafoakTxhddprmf", "#Tx.m_vb_An9ggHgVnOTS"}
 
         ' For the names that the program uses both for text and as a guard: the numbers up to lastGuard
         ' are the guard's, the others are text.
