@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class ILMAIN
   Inherits System.Windows.Forms.Form
 
-  Private wlf, wlg As String 'fp 크기 설정 저장용
+  Private wlf As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("ILMAIN.wlf"), wlg As String 'fp 크기 설정 저장용
   Private wll As Boolean
   Private wlx As Boolean
   Private wmj As Boolean

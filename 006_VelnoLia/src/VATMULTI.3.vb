@@ -24,8 +24,8 @@ Partial Public Class VATMULTI
     ''' Passed with apis to util.cfgRead, and also used as the whole layout string whenever the
     ''' saved one is blank.
     ''' </summary>
-    Private apir As String
-    Private apis As String
+    Private apir As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("VATMULTI.apir")
+    Private apis As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("VATMULTI.apis")
     ''' <summary>
     ''' Layout string laid out as fixed-width slices: four numeric fields in its first 18
     ''' characters, then three characters per grid column, then the option flags.

@@ -52,6 +52,17 @@ Partial Public Class XVAT
     End Function
 
     ''' <summary>
+    ''' The list grid's columns from the invoice layout (F043): built while loading, before avkf sets their
+    ''' widths and F읽기 fills them (avkg), and again after the layout is changed (F칼럼리셋).
+    ''' </summary>
+    Private Sub avkg()
+        FP_파일불러오기FORM()
+    End Sub
+    Private Sub F칼럼리셋()
+        FP_파일불러오기FORM()
+    End Sub
+
+    ''' <summary>
     ''' Steps of the tax-invoice screen whose bodies are not in the sources. They keep the callers'
     ''' contracts (checks answer False) and do nothing else.
     ''' </summary>
@@ -63,8 +74,6 @@ Partial Public Class XVAT
         Return False
     End Function
     Private Sub sb전자계산서_reader(ByVal cn As OleDbConnection, ByVal a As Boolean, ByVal b As Boolean)
-    End Sub
-    Private Sub F칼럼리셋()
     End Sub
     Private Sub av제목표시()
     End Sub
@@ -93,8 +102,6 @@ Partial Public Class XVAT
     Private Sub avon(ByVal nRow As Integer, ByVal nCol As Integer)
     End Sub
     Private Sub sum_fpS(ByVal fpS As FarPoint.Win.Spread.SheetView)
-    End Sub
-    Private Sub avkg()
     End Sub
     Private Sub A초기화(ByVal sender As Object, ByVal e As EventArgs)
     End Sub

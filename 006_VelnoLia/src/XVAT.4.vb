@@ -6,12 +6,12 @@ Imports ed6Ijd6V48tSg9p6EG
 Partial Public Class XVAT
     Inherits System.Windows.Forms.Form
 
-    Private avid As String
-    Private avie As String
+    Private avid As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avid")
+    Private avie As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avie")
     Private avif As String
     Private avig As String
-    Private avih As String
-    Private avii As String
+    Private avih As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avih")
+    Private avii As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avii")
     Private avij As String
     Private avip As String
     Private aviq As Boolean

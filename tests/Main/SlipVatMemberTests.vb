@@ -1,0 +1,130 @@
+Imports VelnoLia
+
+''' <summary>
+''' Members of the slip entry (ILMAIN), the tax-invoice screen (XVAT) and the multi-issue screen (VATMULTI) that
+''' their callers reach from a user's clicks: paste and undo-delete, the search a shown window runs for the
+''' name it was opened with, the save of the buttons that save and then print or issue, the one-line issue.
+''' </summary>
+Public Class SlipVatMemberTests
+
+    Private Const XvatSkip As String = "config.F메뉴포인터 ends the program (End) on a ChkPass code it does not list: XVAT.F로딩초기화 checks ChkPass(#3867250, 70) and ChkPass(#3867258, 2) (hidden menu codes). Runs once that is settled."
+
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+    End Sub
+
+    ''' <summary>
+    ''' XVAT opened for a customer's name (as the trade screen's revised-invoice button opens it) searches its list for
+    ''' that name once it is shown, in the column its first sort choice names: a hidden text, so the list is asked for
+    ''' a field it does not hold.
+    ''' </summary>
+    <Fact(Skip:=XvatSkip)>
+    Public Sub XVAT_이름으로_열면_그_이름을_찾는다()
+        ProgramStart.LogIn()
+        Dim f As New XVAT(1, "한빛상사")
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.fpS.RowCount = 1
+            Dim seen As Integer = ProgramStart.Messages.Count
+            ' Xvfb has no window manager to activate the window: it gets the activation a click on it gives.
+            GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal("한빛상사", f.tb검색.Text)
+            Assert.Contains("QQ:" & f.cb정렬.Items(0).ToString & ": 올바르지 않은 필드요청입니다! 코드확인요망!", ProgramStart.Messages.Skip(seen))
+        Finally
+            ProgramStart.Done(f)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' "Save, then print on paper" saves the entry sheet through the screen's own save (its checks, the copy of the
+    ''' command record it updates into INVCMD1, its statement) and goes on only when that stored a row. The list holds
+    ''' no 대금전송번호 column, so the record it updates is key 0, and its statement (parameters named, bound by
+    ''' position) fails: nothing is stored, reloaded or printed.
+    ''' </summary>
+    <Fact(Skip:=XvatSkip)>
+    Public Sub XVAT_저장후종이인쇄는_저장한_건수로_진행한다()
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO INVCMD (INVCMD_MGTKEY,INVCMD_TAXAMT) VALUES ('0',100)")
+        ProgramStart.LogIn()
+        Dim f As XVAT = CType(menuGO.F폼객체("XVAT", 1), XVAT)
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.bt추가.PerformClick()
+            For Each c In {(2, 4, "123456-7890123"), (3, 4, "123-45-67890"), (3, 11, "한빛상사"), (2, 20, "654321-0987654"), (3, 20, "987-65-43210"), (3, 27, "buyer@example.kr")}
+                f.FpS매출.Cells(c.Item1, c.Item2).Text = c.Item3
+            Next
+            Dim seen As Integer = ProgramStart.Messages.Count, thrown As Integer = ProgramStart.Thrown.Count
+            f.bt저장후종이인쇄.PerformClick()
+            Application.DoEvents()
+            Assert.Contains("QQ:대금전송번호: 올바르지 않은 필드요청입니다! 코드확인요망!", ProgramStart.Messages.Skip(seen))
+            Assert.Equal(1, CInt(ProgramStart.Run(ProgramStart.Database, "SELECT COUNT(*) FROM INVCMD1 WHERE INVCMD_MGTKEY='0'")))
+            Assert.Equal(100D, CDec(ProgramStart.Run(ProgramStart.Database, "SELECT INVCMD_TAXAMT FROM INVCMD")))
+            Assert.Equal(0, f.fpS.RowCount)
+            Assert.Equal(thrown, ProgramStart.Thrown.Count)
+        Finally
+            ProgramStart.Done(f)
+            ProgramStart.Run(ProgramStart.Database, "DELETE FROM INVCMD")
+            ProgramStart.Run(ProgramStart.Database, "DELETE FROM INVCMD1")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' In the slip entry the undo of a delete puts the removed entry back where it was, and a paste puts the copied
+    ''' entry below the selected line.
+    ''' </summary>
+    <Fact(Skip:="config.F메뉴포인터 ends the program (End) on a ChkPass code it does not list: ILMAIN Load checks ChkPass(""DIP전표입력환경"") and 17 more DIP codes. Runs once that is settled.")>
+    Public Sub ILMAIN_삭제취소와_붙여넣기()
+        ProgramStart.LogIn()
+        ProgramStart.Answers("확인") = DialogResult.Yes
+        Dim f As ILMAIN = CType(menuGO.F폼객체("ILMAIN"), ILMAIN)
+        f.Show()
+        Try
+            Dim lines = Function() Enumerable.Range(0, f.fpS.RowCount).Select(Function(r) f.fpS.Cells(r, 0).Text).ToArray
+            f.fpS.RowCount = 6
+            For r = 0 To 5 : f.fpS.Cells(r, 0).Text = {"A1", "A2", "B1", "B2", "C1", "C2"}(r) : Next
+            f.fpS.SetActiveCell(2, 0)
+            f.ctm삭제선택.PerformClick()
+            Assert.Equal({"A1", "A2", "C1", "C2"}, lines())
+            f.ctm삭제취소.PerformClick()
+            Assert.Equal({"A1", "A2", "B1", "B2", "C1", "C2"}, lines())
+
+            f.fpS.SetActiveCell(0, 0)
+            f.ctm복사읽기선택.PerformClick()
+            f.fpS.SetActiveCell(4, 0)
+            f.ctm복사쓰기뒤.PerformClick()
+            Assert.Equal({"A1", "A2", "B1", "B2", "C1", "C2", "A1", "A2"}, lines())
+        Finally
+            ProgramStart.Answers.Remove("확인")
+            ProgramStart.Done(f)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The multi-issue screen issues a row as one line: one issue whose one item carries the row's supply amount
+    ''' and tax.
+    ''' </summary>
+    <Fact(Skip:="config.F메뉴포인터 ends the program (End) on a ChkPass code it does not list: VATMULTI's Load reaches ChkPass(""복수공급자권한부여"", 74) through MainUt.F복수공급자컨트롤제어. Runs once that is settled.")>
+    Public Sub VATMULTI_한줄발행은_행을_한줄로_낸다()
+        ProgramStart.LogIn()
+        Dim f As VATMULTI = CType(menuGO.F폼객체("VATMULTI"), VATMULTI)
+        f.Show()
+        Try
+            Dim col = Function(s As FarPoint.Win.Spread.SheetView, name As String) Enumerable.Range(0, s.ColumnCount).First(Function(c) s.Columns(c).Label = name)
+            f.FpS.RowCount = 1
+            f.FpS.Cells(0, col(f.FpS, "공급가액")).Text = "10000"
+            f.FpS.Cells(0, col(f.FpS, "세액")).Text = "1000"
+            ' The program's own connection type (the OleDb stand-in compiled into VelnoLia), open as F출력처리 hands it on.
+            Dim cn As Object = Activator.CreateInstance(GetType(VATMULTI).Assembly.GetType("System.Data.OleDb.OleDbConnection"), config.ConnStr)
+            cn.Open()
+            Assert.True(f.F한줄발행(cn, 0))
+            cn.Close()
+            Assert.Equal(1, f.FpsDB.RowCount)
+            Assert.Equal(10000.0, util.drVAL(f.FpsDB.Cells(0, col(f.FpsDB, "총공급가액")).Text, True))
+            Assert.Equal(1000.0, util.drVAL(f.FpsDB.Cells(0, col(f.FpsDB, "총세액")).Text, True))
+        Finally
+            ProgramStart.Done(f)
+        End Try
+    End Sub
+End Class
