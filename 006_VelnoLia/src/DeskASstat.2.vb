@@ -4,11 +4,11 @@ Partial Public Class DeskASstat
     ''' <summary>
     ''' Default layout record, used whenever the stored record or its column-width part is blank.
     ''' </summary>
-    Dim elq As String
+    Dim elq As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("DeskASstat.elq")
     ''' <summary>
     ''' Key under which the layout record is read by F창설정읽기 and written back on closing.
     ''' </summary>
-    Dim elr As String
+    Dim elr As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("DeskASstat.elr")
     ''' <summary>
     ''' Layout record as last read by F창설정읽기; closing compares the fresh record against it so an
     ''' unchanged layout is not written again.

@@ -9,7 +9,7 @@ Partial Public Class DeskTop
 
     Inherits System.Windows.Forms.Form
 
-    Private gvp As System.Collections.ArrayList
+    Private gvp As New System.Collections.ArrayList
 
     Private Sub bt전표삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전표삭제.Click
         Call ctm최근내역삭제_Click(sender, e)

@@ -5,7 +5,7 @@ Partial Public Class DeskTop
     ''' guw holds the layout string to compare against when closing, and guy names the setting that
     ''' cfg writes it under.
     ''' </summary>
-    Dim guw As String, guy As String
+    Dim guw As String, guy As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("DeskTop.guy")
 
     Private Sub DeskTop_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If xID = "galvevel" Then Me.Close()

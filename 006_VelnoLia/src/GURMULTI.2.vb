@@ -12,8 +12,8 @@ Partial Public Class GURMULTI
     ''' Default layout string, used when nothing is saved under cfgCurr or when the saved string has
     ''' no column part.
     ''' </summary>
-    Private cfgFix As String
-    Private cfgCurr As String
+    Private cfgFix As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("GURMULTI.cfgFix")
+    Private cfgCurr As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("GURMULTI.cfgCurr")
     ''' <summary>
     ''' Layout string as last loaded. FormTO compares the new layout against it so an unchanged
     ''' layout is not written back.

@@ -12,7 +12,7 @@ Partial Public Class ILEST
     ''' stored under it. vxj keeps the string as loaded, so closing can skip writing an unchanged
     ''' value.
     ''' </summary>
-    Private vxh As String, vxi As String, vxj As String
+    Private vxh As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("ILEST.vxh"), vxi As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("ILEST.vxi"), vxj As String
     ''' <summary>
     ''' Its only use here is to get the 90-degree text rotation during initialization.
     ''' </summary>

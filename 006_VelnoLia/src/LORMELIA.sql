@@ -38,3 +38,5 @@ CREATE TABLE DRPART (PARTCODE nvarchar(20) NOT NULL PRIMARY KEY,PARTNAME nvarcha
 CREATE TABLE 스마트캐쉬_직원테이블 (아이디 nvarchar(50))
 -- ZHRM01: IWOLJEGO.Fk초기화's category grid (select code,name from ZHRM01) and F화면출력's join on it (A.inputcode = C.code, C.NAME).
 CREATE TABLE ZHRM01 (code int NOT NULL PRIMARY KEY,name nvarchar(50))
+-- 거래처: DeskTop.gvx's customer search (the two SELECTs of its columns, WHERE ISNULL(사용중지,0)=0 and the LIKE conditions).
+CREATE TABLE 거래처 (글번호 int IDENTITY(1,1) NOT NULL PRIMARY KEY,출력순위 int,Bit_검사실 int,Bit_치과 int,Bit_영상 int,Bit_환자 int,거래처명 nvarchar(100),조회비고 nvarchar(255),거래처TEL nvarchar(50),거래처FAX nvarchar(50),거래처REG nvarchar(20),핸드폰 nvarchar(50),EMAIL nvarchar(100),ID nvarchar(50),직급 nvarchar(50),담당 nvarchar(50),홈페이지 nvarchar(100),주소 nvarchar(255),계산서주소 nvarchar(255),우편번호 nvarchar(10),계산서우편번호 nvarchar(10),계산서사업자명 nvarchar(100),거래처코드 nvarchar(20),사용중지 int)

@@ -8,7 +8,7 @@ Partial Public Class TIOSHEET
     ''' is the part of aocw from character 19 on and holds the three-digit column widths that aoge
     ''' applies.
     ''' </summary>
-    Private aocs As String, aoct As String, aocw As String, aocx As String
+    Private aocs As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("aocs"), aoct As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("aoct"), aocw As String, aocx As String
     ''' <summary>
     ''' Held False while FormLoad fills and selects cb입력구분, then set True.
     ''' </summary>
