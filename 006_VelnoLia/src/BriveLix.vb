@@ -198,7 +198,12 @@ Partial Public Class BriveLix
     End Sub
 
     Private addq As frmPRINT
-    Private addr As C지점고정
+    ' The branch helper the designer makes (m지점고정), under the name Load and the branch list use.
+    Private ReadOnly Property addr As C지점고정
+        Get
+            Return m지점고정
+        End Get
+    End Property
     ''' <summary>
     ''' Branch array built by JIGARR만들기 from the checked list items and scope.
     ''' </summary>

@@ -298,8 +298,8 @@ Partial Public Class GURMAN
     Private mPrintForm2 As frmPRINT
     Private mInt23 As Integer
     Private mInt24 As Integer
-    Private uzt As String
-    Private uzu As String
+    Private uzt As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("GURMAN.uzt")
+    Private uzu As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("GURMAN.uzu")
     Private uzv As String
     Private mTable3 As DataTable
 
