@@ -181,7 +181,7 @@ Partial Public Class frmPRINT
     ''' GetUpperBound(1) give the limit of each dimension, and both arrays are Nothing until then.
     ''' </summary>
     Public spFIELD(,) As String
-    Public spFIELD항목변경() As String
+    Public spFIELD항목변경() As String = New String() {}
     Public spEXTEND(,) As String
     ''' <summary>
     ''' As with a복수쉬트Title, items come back as Object and need a cast under Option Strict On.
