@@ -30,7 +30,7 @@ Public Class TablesTests
     ''' XVAT opens on an empty invoice book (계산서대장 has no newest 일자); once the book holds an invoice newer
     ''' than the stored date, reading the list keeps that date and asks whether to run the expanded pass.
     ''' </summary>
-    <Fact(Skip:="config.F메뉴포인터 ends the program (End) on a ChkPass code it does not list: XVAT.F로딩초기화 (now run, its guard 21056 answering True) checks ChkPass with hidden menu codes. Runs once that is settled.")>
+    <Fact(Skip:=SlipVatMemberTests.XvatSkip)>
     Public Sub XVAT_빈_계산서대장으로_열리고_새_계산서는_확장수행을_묻는다()
         Dim f As XVAT = CType(Open("XVAT", 3), XVAT)
         Try

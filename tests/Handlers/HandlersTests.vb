@@ -149,7 +149,7 @@ Public Class HandlersTests
     ''' Choosing a correction reason in the invoice grid turns the correction controls on for a reason
     ''' and off for none; entering a cell starts editing.
     ''' </summary>
-    <Fact(Skip:="config.F메뉴포인터 ends the program (End) on a ChkPass code it does not list: XVAT.F로딩초기화 (now run, its guard 21056 answering True) checks ChkPass with hidden menu codes. Runs once that is settled.")>
+    <Fact(Skip:=SlipVatMemberTests.XvatSkip)>
     Public Sub XVAT_수정사유_선택과_셀진입()
         Dim f As XVAT = CType(menuGO.F폼객체("XVAT", 3), XVAT)
         f.Show()

@@ -7,7 +7,7 @@ Imports VelnoLia
 ''' </summary>
 Public Class SlipVatMemberTests
 
-    Private Const XvatSkip As String = "config.F메뉴포인터 ends the program (End) on a ChkPass code it does not list: XVAT.F로딩초기화 checks ChkPass(#3867250, 70) and ChkPass(#3867258, 2) (hidden menu codes). Runs once that is settled."
+    Friend Const XvatSkip As String = "config.F메뉴포인터 ends the program (End) on a ChkPass code it does not list: XVAT.F로딩초기화 checks ChkPass(#3867250, 70) and ChkPass(#3867258, 2) (hidden menu codes). Runs once that is settled."
 
     Public Sub New()
         ProgramStart.BehindLicenceCheck()
