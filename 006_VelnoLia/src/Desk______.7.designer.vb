@@ -759,7 +759,7 @@ Partial Public Class Desk전자충전관리 : Inherits System.Windows.Forms.Form
         '
         'i평가아이콘
         '
-        Me.i평가아이콘.ImageStream = CType(resources.GetObject(""), System.Windows.Forms.ImageListStreamer)
+        Me.i평가아이콘.ImageStream = CType(resources.GetObject("i평가아이콘.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.i평가아이콘.TransparentColor = System.Drawing.Color.Transparent
         Me.i평가아이콘.Images.SetKeyName(0, "")
         Me.i평가아이콘.Images.SetKeyName(1, "")
