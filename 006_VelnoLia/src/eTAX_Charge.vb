@@ -58,7 +58,8 @@ Public Class eTAX_Charge
     ''' </summary>
     Dim 일련번호 As Integer
     ''' <summary>
-    ''' Indexed by row; column 0 holds the package amount.
+    ''' Indexed by row; column 0 holds the package amount. It starts as the amounts on bt150 … bt830 in the rows
+    ''' s버튼클릭 maps them to, the other columns as the SMS top-up's table has them; that caller replaces it.
     ''' </summary>
-    Public a전자충전(,) As Object
+    Public a전자충전(,) As Object = New Object(,) {{150, 1152, 0, ""}, {300, 1153, 0, ""}, {650, 1154, 0, ""}, {215, 1187, 0, ""}, {385, 1188, 0, ""}, {830, 1189, 0, ""}}
 End Class
