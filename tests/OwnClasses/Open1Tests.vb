@@ -1,7 +1,8 @@
 Imports VelnoLia
 
 ''' <summary>
-''' Issue 6's screens opened the way their callers open them, where a fault that stopped them was mended.
+''' Issue 6's screens and issue 23's tax-invoice top-up dialog opened the way their callers open them, where a fault
+''' that stopped them was mended.
 ''' </summary>
 Public Class Open1Tests
 
@@ -63,6 +64,37 @@ Public Class Open1Tests
             Assert.Empty(ProgramStart.Thrown)
             Assert.True(sorted)
             Assert.Equal(120.0F, width)
+        Finally
+            ProgramStart.LogOut()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The tax-invoice top-up dialog, built as Desk특수업종.bt전자충전_Click builds it for a service customer (that
+    ''' screen's Load closes it past KEYLIMIT before its grid is set up, so the button can't be reached), has its own
+    ''' table: with the multiplier at 2, the 300 button tops up 600, and the total is the existing amount plus 600 as
+    ''' util.TRA shows it (an existing amount of one digit, the only kind TRA's pictures "0" and "," keep as written).
+    ''' </summary>
+    <Fact>
+    Public Sub 전자충전창의_300버튼이_배수만큼_충전한다()
+        ProgramStart.LogIn()
+        Try
+            Dim dlg = New eTAX_Charge
+            dlg.Text = "충전창  [ 거래처 ]"
+            dlg.tb기존.Text = util.TRA(util.drVAL("5", True), "0", "원", -1, -1).Trim
+            dlg.tb합계.Text = dlg.tb기존.Text
+            dlg.tb비고.Text = ""
+            Dim 충전, 합계 As String
+            ProgramStart.Answering(Function(f) f Is dlg, Sub(f)
+                                                             dlg.up배수.Value = 2
+                                                             dlg.bt300.PerformClick()
+                                                             충전 = dlg.tb충전.Text
+                                                             합계 = dlg.tb합계.Text
+                                                             dlg.bt적용.PerformClick()
+                                                         End Sub, Sub() Assert.Equal(DialogResult.OK, dlg.ShowDialog()))
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal("600", 충전)
+            Assert.Equal(util.TRA(5 + 600, ",", "", -1, -1).Trim, 합계)
         Finally
             ProgramStart.LogOut()
         End Try
