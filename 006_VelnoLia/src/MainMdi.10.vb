@@ -62,7 +62,7 @@ Partial Public Class MainMdi
     End Sub
     ''' <summary>
     ''' Builds one Font from the font text through F폰트객체생성 and a Color from HTML notation, then
-    ''' gives that same Font object and colour to every favourite icon button in aftl.
+    ''' gives that same Font object and colour to every favourite icon button in p즐겨찾기메뉴버튼.
     ''' </summary>
     Private Sub afxq(ByVal a As String, ByVal b As String)
         Dim i As Integer
@@ -75,17 +75,17 @@ Partial Public Class MainMdi
 
         ' An empty first slot means no icon buttons have been built yet, so there is nothing to
         ' restyle.
-        If aftl(0) Is Nothing = True Then
+        If p즐겨찾기메뉴버튼(0) Is Nothing = True Then
             Exit Sub
         End If
 
 
-        For i = 0 To aftl.Length - 1
+        For i = 0 To p즐겨찾기메뉴버튼.Length - 1
             ' Each button is wrapped on its own, so one failing button does not stop the rest from
             ' being restyled.
             Try
-                aftl(i).Font = 폰트
-                aftl(i).ForeColor = 색상
+                p즐겨찾기메뉴버튼(i).Font = 폰트
+                p즐겨찾기메뉴버튼(i).ForeColor = 색상
             Catch ex As Exception
                 '끊긴 즐겨찾기 메뉴수정
             End Try
@@ -205,19 +205,19 @@ Partial Public Class MainMdi
             afts = -1
 
 
-            For i = 0 To aftm.Count - 1
-                aftl(i).BackColor = Color.Transparent
+            For i = 0 To al즐겨찾기아이콘쪽번호.Count - 1
+                p즐겨찾기메뉴버튼(i).BackColor = Color.Transparent
             Next
 
 
-            For i = 0 To aftm.Count - 1
+            For i = 0 To al즐겨찾기아이콘쪽번호.Count - 1
                 ' Skips the dragged icon itself, whose tag is aftq.
-                If aftq <> aftl(i).Tag Then
-                    If aftm(i).Bounds.Contains(FormP) Then
+                If aftq <> p즐겨찾기메뉴버튼(i).Tag Then
+                    If p즐겨찾기메뉴버튼(i).Bounds.Contains(FormP) Then
 
                         '아이콘 영역표시
-                        aftl(i).BackColor = Color.LightGray
-                        afts = aftl(i).Tag
+                        p즐겨찾기메뉴버튼(i).BackColor = Color.LightGray
+                        afts = p즐겨찾기메뉴버튼(i).Tag
 
                         aftk = True
 
@@ -248,8 +248,8 @@ Partial Public Class MainMdi
         aftn = False
         aftj = False
 
-        For i = 0 To aftl.Length - 1
-            aftl(i).Visible = False
+        For i = 0 To p즐겨찾기메뉴버튼.Length - 1
+            p즐겨찾기메뉴버튼(i).Visible = False
         Next
 
         If aftk = True Then '즐겨찾기 메뉴간 이동 합치기
@@ -401,7 +401,7 @@ Partial Public Class MainMdi
     ''' </summary>
     Private Sub afya(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기메뉴이동드래그.Click
 
-        If aftl(0) Is Nothing = True Then Exit Sub
+        If p즐겨찾기메뉴버튼(0) Is Nothing = True Then Exit Sub
 
         If ctm즐겨찾기메뉴이동드래그.Checked = True Then
             ctm즐겨찾기메뉴이동드래그.Checked = False

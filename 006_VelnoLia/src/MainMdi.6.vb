@@ -96,11 +96,11 @@ Partial Public Class MainMdi
     ''' </summary>
     Public Sub F즐겨찾기_아이콘재배열()
         Cursor = Cursors.WaitCursor
-        ' If slot 0 of a즐겨찾기버튼 is empty, the whole hide loop is skipped.
-        If Not a즐겨찾기버튼(0) Is Nothing Then
+        ' If slot 0 of p즐겨찾기메뉴버튼 is empty, the whole hide loop is skipped.
+        If Not p즐겨찾기메뉴버튼(0) Is Nothing Then
             Dim i As Integer
-            For i = 0 To a즐겨찾기버튼.Length - 1
-                a즐겨찾기버튼(i).Visible = False
+            For i = 0 To p즐겨찾기메뉴버튼.Length - 1
+                p즐겨찾기메뉴버튼(i).Visible = False
             Next
         End If
         If ctm즐겨찾기아이콘표시.Checked = False Then
@@ -378,18 +378,18 @@ Partial Public Class MainMdi
         ctm즐겨찾기아이콘1개삭제.Visible = False
         ctm즐겨찾기아이콘이름변경.Visible = False
 
-        If al즐겨찾기영역 Is Nothing Then Exit Sub
-        If a즐겨찾기버튼(0) Is Nothing Then Exit Sub
+        If al즐겨찾기아이콘쪽번호 Is Nothing Then Exit Sub
+        If p즐겨찾기메뉴버튼(0) Is Nothing Then Exit Sub
         If fp즐겨찾기S.RowCount = 0 Then Exit Sub
         Dim i As Integer
         ' Area i pairs with button i. The first area whose property, read by name with p마우스위치, is
         ' true sets the selected icon from that button's Tag.
-        For i = 0 To al즐겨찾기영역.Count - 1
-            If CallByName(al즐겨찾기영역(i), ProtectedStrings.Text(2746726), CallType.Get, p마우스위치) Then
-                n선택아이콘번호 = a즐겨찾기버튼(i).Tag
-                ctm즐겨찾기아이콘1개삭제.Text = ProtectedStrings.Text(2746746) & a즐겨찾기버튼(i).Text & ProtectedStrings.Text(2746776)
+        For i = 0 To al즐겨찾기아이콘쪽번호.Count - 1
+            If CallByName(al즐겨찾기아이콘쪽번호(i), ProtectedStrings.Text(2746726), CallType.Get, p마우스위치) Then
+                n선택아이콘번호 = p즐겨찾기메뉴버튼(i).Tag
+                ctm즐겨찾기아이콘1개삭제.Text = ProtectedStrings.Text(2746746) & p즐겨찾기메뉴버튼(i).Text & ProtectedStrings.Text(2746776)
                 ctm즐겨찾기아이콘1개삭제.Visible = True
-                ctm즐겨찾기아이콘이름변경.Text = ProtectedStrings.Text(2746782) & a즐겨찾기버튼(i).Text & ProtectedStrings.Text(2746816)
+                ctm즐겨찾기아이콘이름변경.Text = ProtectedStrings.Text(2746782) & p즐겨찾기메뉴버튼(i).Text & ProtectedStrings.Text(2746816)
                 ctm즐겨찾기아이콘이름변경.Visible = True
                 Exit For
             End If
