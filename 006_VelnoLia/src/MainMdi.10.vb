@@ -232,8 +232,8 @@ Partial Public Class MainMdi
     End Sub
 
     ''' <summary>
-    ''' Drop handler that ends the drag, hides every button, and reorders afta when a target was
-    ''' hit. It then rebuilds the icons from afta, saves them, and rearranges them; that last part
+    ''' Drop handler that ends the drag, hides every button, and reorders x즐겨찾기목록 when a target was
+    ''' hit. It then rebuilds the icons from x즐겨찾기목록, saves them, and rearranges them; that last part
     ''' runs even when nothing moved.
     ''' </summary>
     Private Sub afxv(ByVal a As System.Object, ByVal b As System.EventArgs)
@@ -257,7 +257,7 @@ Partial Public Class MainMdi
             Dim 문자10, 문자3, 현재10 As String
             Dim ls As Integer
 
-            현재10 = afta
+            현재10 = x즐겨찾기목록
 
             문자10 = drSTR(afts, 3)
             문자3 = drSTR(aftq, 3)
@@ -270,7 +270,7 @@ Partial Public Class MainMdi
                 현재10 = STRT(현재10, 문자3, "")
                 현재10 = 현재10 & 문자3
 
-                afta = 현재10
+                x즐겨찾기목록 = 현재10
 
 
             Else
@@ -289,7 +289,7 @@ Partial Public Class MainMdi
                     ' Inserts the dragged entry before the target. For example, "001002003" with
                     ' 003 dropped on 001 becomes "001002", then ls = 1, then "003001002". The
                     ' large length simply takes the rest of the string.
-                    afta = SUBS(현재10, 1, ls - 1) & 문자3 & SUBS(현재10, ls, 10000000)
+                    x즐겨찾기목록 = SUBS(현재10, 1, ls - 1) & 문자3 & SUBS(현재10, ls, 10000000)
 
                 End If
 
@@ -298,7 +298,7 @@ Partial Public Class MainMdi
 
         End If
 
-        F즐겨찾기생성(afta)
+        F즐겨찾기생성(x즐겨찾기목록)
 
         save_cfg즐겨찾기()
         F즐겨찾기_아이콘재배열()
@@ -335,7 +335,7 @@ Partial Public Class MainMdi
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
 
 
-        즐겨찾기 = STRT(afta, drSTR(aftt, 3), "")
+        즐겨찾기 = STRT(x즐겨찾기목록, drSTR(aftt, 3), "")
 
         즐겨찾기 = StrIF(즐겨찾기.Length = 0, DrCode(2749868), 즐겨찾기)
 

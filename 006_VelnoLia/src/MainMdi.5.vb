@@ -6,8 +6,8 @@ Partial Public Class MainMdi
 #Region "클래스변수 인스턴스화- 게층별(Layer)메뉴구축 클래스"
     ''' <summary>
     ''' afsy holds the settings string read in 환경읽기, which is parsed by 1-based character position;
-    ''' afsz holds the favourites text read in 환경복구; afta is emptied when the favourites list is
-    ''' cleared; aftb stands in for an empty favourites string in F즐겨찾기생성.
+    ''' afsz holds the favourites text read in 환경복구; aftb stands in for an empty favourites string
+    ''' in F즐겨찾기생성.
     ''' </summary>
     Dim afsy, afsz, afta, aftb As String
     Dim aftg As String
@@ -380,7 +380,7 @@ Partial Public Class MainMdi
     End Sub
     ''' <summary>
     ''' Reads the string as 3-character menu indices into config.al전체메뉴, so "003017" fills two rows
-    ''' from entries 3 and 17; one special string empties the grid and afta and returns without
+    ''' from entries 3 and 17; one special string empties the grid and x즐겨찾기목록 and returns without
     ''' saving, and an empty string falls back to aftb.
     ''' </summary>
     Public Sub F즐겨찾기생성(ByVal c즐겨찾기 As String)
@@ -389,7 +389,7 @@ Partial Public Class MainMdi
         c즐겨찾기 = c즐겨찾기.TrimEnd
         If c즐겨찾기 = AppCommonStrings.Decoder.GetString(2745894) Then
             fp즐겨찾기S.RowCount = 0
-            afta = "" '초기화
+            x즐겨찾기목록 = "" '초기화
             Exit Sub
         End If
 

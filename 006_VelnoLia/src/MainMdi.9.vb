@@ -6,7 +6,7 @@ Partial Public Class MainMdi
 
 #Region "즐겨찾기 변수"
     ''' <summary>
-    ''' Saved favourites as consecutive three-character menu numbers, decoded by Button_Load즐겨찾기.
+    ''' Not filled: Button_Load즐겨찾기 decodes the favourites that save_cfg즐겨찾기 keeps in x즐겨찾기목록.
     ''' </summary>
     Private aft즐겨찾기 As String
     ''' <summary>
@@ -16,9 +16,10 @@ Partial Public Class MainMdi
 
     ''' <summary>
     ''' Icon buttons built once by Button_Load즐겨찾기; the array has one more slot than the decoded
-    ''' favourites, and Menu_RePost즐겨찾기 uses the extra slot for the weather tile.
+    ''' favourites, and Menu_RePost즐겨찾기 uses the extra slot for the weather tile. Before the
+    ''' first build it holds one empty slot, which its readers take for no icons built yet.
     ''' </summary>
-    Private p즐겨찾기메뉴버튼() As Button
+    Private p즐겨찾기메뉴버튼(0) As Button
     ''' <summary>
     ''' Bounds of each placed button, rebuilt on every Menu_RePost즐겨찾기 pass in the same order as the
     ''' buttons.
@@ -293,10 +294,10 @@ Partial Public Class MainMdi
         Try
             ' Each favourite takes three characters, e.g. "004012" gives c=2 with numbers 4 and
             ' 12.
-            Dim c As Integer = LEN(Me.aft즐겨찾기) / 3
+            Dim c As Integer = LEN(Me.x즐겨찾기목록) / 3
 
             For i = 1 To c
-                Dim num = SUBS(Me.aft즐겨찾기, (i - 1) * 3 + 1, 3) : Dim n As Integer = Val(num)
+                Dim num = SUBS(Me.x즐겨찾기목록, (i - 1) * 3 + 1, 3) : Dim n As Integer = Val(num)
                 '--[배열 sys 추가]
                 If config.al전체메뉴 IsNot Nothing AndAlso n < config.al전체메뉴.Length Then
                     ' Numbers at or beyond the menu count are skipped.
