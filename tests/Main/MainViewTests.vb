@@ -4,7 +4,8 @@ Imports VelnoLia
 ''' Main, the menu window, made the way LOGO2015 makes it once the licence check has passed:
 ''' Initial.PUBARRAY fills the menu lists, then New Main builds the view and labels its items. A
 ''' menu item's Text is the command its Click handler hands to MainMenuSender, and
-''' MainMenuExcuterGO finds that command by its position in the Initial list of its group.
+''' MainMenuExcuterGO finds that command by its position in the Initial list of its group. MainMdi, the
+''' logo window Main's Load makes inside it, is shown on its own (an MDI child needs Main shown).
 ''' </summary>
 Public Class MainViewTests
 
@@ -27,6 +28,34 @@ Public Class MainViewTests
             Assert.Same(f.Menu판매6, f.Menu판매6_2.OwnerItem)
             Assert.Same(f.Menu판매, f.Menu판매6.OwnerItem)
             Assert.Same(f.Menu기타5_4, f.ctm계정과목변경.OwnerItem)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' MainMdi's favourite icons: the favourites given as their setting holds them (three-digit menu numbers, which
+    ''' F즐겨찾기생성 puts in the list) and shown as icons through the "show icons" menu item; releasing the mouse on a
+    ''' favourite's icon with no other icon under it (afxv) lays the same favourites out again as new icons.
+    ''' </summary>
+    <Fact>
+    Public Sub 즐겨찾기_아이콘에서_마우스를_놓으면_즐겨찾기를_아이콘으로_다시_놓는다()
+        ProgramStart.BehindLicenceCheck()
+        Dim icons = Function(m As MainMdi) CType(GetType(MainMdi).GetField("p즐겨찾기메뉴버튼", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m), Button())
+        Using f As New MainMdi
+            f.Show()
+            ' C즐겨찾기 leaves the menu icons unread here (EtcParams.check_Rn): empty slots stand for them.
+            config.img아이콘배열 = New Image(config.al전체메뉴.Length - 1) {}
+            f.F즐겨찾기생성("004")
+            f.ctm즐겨찾기아이콘표시.PerformClick()
+            Dim icon = icons(f)(0)
+            Assert.Equal({4, -1}, icons(f).Select(Function(b) CInt(b.Tag)))
+
+            GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(icon, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Assert.False(icon.Visible)
+            Assert.NotSame(icon, icons(f)(0))
+            Assert.Equal({4, -1}, icons(f).Select(Function(b) CInt(b.Tag)))
+            Assert.True(icons(f).All(Function(b) b.Visible))
+            Assert.Equal(1, f.fp즐겨찾기S.RowCount)
+            Assert.Equal(config.al전체메뉴(4), f.fp즐겨찾기S.Cells(0, 0).Text)
         End Using
     End Sub
 
