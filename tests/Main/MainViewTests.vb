@@ -40,6 +40,7 @@ Public Class MainViewTests
     Public Sub 즐겨찾기_아이콘에서_마우스를_놓으면_즐겨찾기를_아이콘으로_다시_놓는다()
         ProgramStart.BehindLicenceCheck()
         Dim icons = Function(m As MainMdi) CType(GetType(MainMdi).GetField("p즐겨찾기메뉴버튼", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m), Button())
+        Dim kept = config.img아이콘배열
         Using f As New MainMdi
             f.Show()
             ' C즐겨찾기 leaves the menu icons unread here (EtcParams.check_Rn): empty slots stand for them.
@@ -57,6 +58,7 @@ Public Class MainViewTests
             Assert.Equal(1, f.fp즐겨찾기S.RowCount)
             Assert.Equal(config.al전체메뉴(4), f.fp즐겨찾기S.Cells(0, 0).Text)
         End Using
+        config.img아이콘배열 = kept
     End Sub
 
 End Class
