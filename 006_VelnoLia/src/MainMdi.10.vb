@@ -62,7 +62,7 @@ Partial Public Class MainMdi
     End Sub
     ''' <summary>
     ''' Builds one Font from the font text through F폰트객체생성 and a Color from HTML notation, then
-    ''' gives that same Font object and colour to every favourite icon button in aftl.
+    ''' gives that same Font object and colour to every favourite icon button in p즐겨찾기메뉴버튼.
     ''' </summary>
     Private Sub afxq(ByVal a As String, ByVal b As String)
         Dim i As Integer
@@ -75,17 +75,17 @@ Partial Public Class MainMdi
 
         ' An empty first slot means no icon buttons have been built yet, so there is nothing to
         ' restyle.
-        If aftl(0) Is Nothing = True Then
+        If p즐겨찾기메뉴버튼(0) Is Nothing = True Then
             Exit Sub
         End If
 
 
-        For i = 0 To aftl.Length - 1
+        For i = 0 To p즐겨찾기메뉴버튼.Length - 1
             ' Each button is wrapped on its own, so one failing button does not stop the rest from
             ' being restyled.
             Try
-                aftl(i).Font = 폰트
-                aftl(i).ForeColor = 색상
+                p즐겨찾기메뉴버튼(i).Font = 폰트
+                p즐겨찾기메뉴버튼(i).ForeColor = 색상
             Catch ex As Exception
                 '끊긴 즐겨찾기 메뉴수정
             End Try
@@ -205,19 +205,19 @@ Partial Public Class MainMdi
             afts = -1
 
 
-            For i = 0 To aftm.Count - 1
-                aftl(i).BackColor = Color.Transparent
+            For i = 0 To al즐겨찾기아이콘쪽번호.Count - 1
+                p즐겨찾기메뉴버튼(i).BackColor = Color.Transparent
             Next
 
 
-            For i = 0 To aftm.Count - 1
+            For i = 0 To al즐겨찾기아이콘쪽번호.Count - 1
                 ' Skips the dragged icon itself, whose tag is aftq.
-                If aftq <> aftl(i).Tag Then
-                    If aftm(i).Bounds.Contains(FormP) Then
+                If aftq <> p즐겨찾기메뉴버튼(i).Tag Then
+                    If p즐겨찾기메뉴버튼(i).Bounds.Contains(FormP) Then
 
                         '아이콘 영역표시
-                        aftl(i).BackColor = Color.LightGray
-                        afts = aftl(i).Tag
+                        p즐겨찾기메뉴버튼(i).BackColor = Color.LightGray
+                        afts = p즐겨찾기메뉴버튼(i).Tag
 
                         aftk = True
 
@@ -232,8 +232,8 @@ Partial Public Class MainMdi
     End Sub
 
     ''' <summary>
-    ''' Drop handler that ends the drag, hides every button, and reorders afta when a target was
-    ''' hit. It then rebuilds the icons from afta, saves them, and rearranges them; that last part
+    ''' Drop handler that ends the drag, hides every button, and reorders x즐겨찾기목록 when a target was
+    ''' hit. It then rebuilds the icons from x즐겨찾기목록, saves them, and rearranges them; that last part
     ''' runs even when nothing moved.
     ''' </summary>
     Private Sub afxv(ByVal a As System.Object, ByVal b As System.EventArgs)
@@ -248,8 +248,8 @@ Partial Public Class MainMdi
         aftn = False
         aftj = False
 
-        For i = 0 To aftl.Length - 1
-            aftl(i).Visible = False
+        For i = 0 To p즐겨찾기메뉴버튼.Length - 1
+            p즐겨찾기메뉴버튼(i).Visible = False
         Next
 
         If aftk = True Then '즐겨찾기 메뉴간 이동 합치기
@@ -257,7 +257,7 @@ Partial Public Class MainMdi
             Dim 문자10, 문자3, 현재10 As String
             Dim ls As Integer
 
-            현재10 = afta
+            현재10 = x즐겨찾기목록
 
             문자10 = drSTR(afts, 3)
             문자3 = drSTR(aftq, 3)
@@ -270,7 +270,7 @@ Partial Public Class MainMdi
                 현재10 = STRT(현재10, 문자3, "")
                 현재10 = 현재10 & 문자3
 
-                afta = 현재10
+                x즐겨찾기목록 = 현재10
 
 
             Else
@@ -289,7 +289,7 @@ Partial Public Class MainMdi
                     ' Inserts the dragged entry before the target. For example, "001002003" with
                     ' 003 dropped on 001 becomes "001002", then ls = 1, then "003001002". The
                     ' large length simply takes the rest of the string.
-                    afta = SUBS(현재10, 1, ls - 1) & 문자3 & SUBS(현재10, ls, 10000000)
+                    x즐겨찾기목록 = SUBS(현재10, 1, ls - 1) & 문자3 & SUBS(현재10, ls, 10000000)
 
                 End If
 
@@ -298,7 +298,7 @@ Partial Public Class MainMdi
 
         End If
 
-        F즐겨찾기생성(afta)
+        F즐겨찾기생성(x즐겨찾기목록)
 
         save_cfg즐겨찾기()
         F즐겨찾기_아이콘재배열()
@@ -335,7 +335,7 @@ Partial Public Class MainMdi
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
 
 
-        즐겨찾기 = STRT(afta, drSTR(aftt, 3), "")
+        즐겨찾기 = STRT(x즐겨찾기목록, drSTR(aftt, 3), "")
 
         즐겨찾기 = StrIF(즐겨찾기.Length = 0, DrCode(2749868), 즐겨찾기)
 
@@ -401,7 +401,7 @@ Partial Public Class MainMdi
     ''' </summary>
     Private Sub afya(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기메뉴이동드래그.Click
 
-        If aftl(0) Is Nothing = True Then Exit Sub
+        If p즐겨찾기메뉴버튼(0) Is Nothing = True Then Exit Sub
 
         If ctm즐겨찾기메뉴이동드래그.Checked = True Then
             ctm즐겨찾기메뉴이동드래그.Checked = False
