@@ -2,9 +2,11 @@ Partial Public Class XORDER
     Inherits System.Windows.Forms.Form
 #Region " Windows Form Designer generated code "
 
-    Private autp As String
+    ' The two lost layout keys are given as markers of their own names: util.cfg keeps a key's first 10 characters,
+    ' and "XORDER.autp" and "XORDER.auts" would both be "#XORDER.au".
+    Private autp As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("autp")
     Private autq As String
-    Private auts As String
+    Private auts As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("auts")
     Private autt As String
     Private auul As Boolean
     Private auum As Boolean

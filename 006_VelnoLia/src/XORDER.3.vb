@@ -175,9 +175,11 @@ Partial Public Class XORDER
         ctm거래처수정.Enabled = BooIF(Me.WORK = 2, True, False) AndAlso BooIF(cfg숫자(CustomStr(27574), CustomStr(27588), "") = 1, True, False)
 
 
-        ' The required order is to select a sort entry, list with auur, raise autv, and then run
-        ' auuv with the Load arguments.
+        ' The required order is to select a sort entry, restore the saved layout (auuq: it may pick
+        ' another sort entry, the dates and the options auur lists by), list with auur, raise autv,
+        ' and then run auuv with the Load arguments.
         Me.cb정렬.SelectedIndex = 0
+        Me.auuq()
         Me.auur()
         Me.autv = True
         Me.auuv(sender, e)

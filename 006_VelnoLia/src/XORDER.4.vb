@@ -8,8 +8,8 @@ Partial Public Class XORDER
 
     Dim autj As String
     Dim autk As String
-    Dim auto As String
-    Dim autr As String
+    Dim auto As String = eaFkVdCf4("XORDER.auto")
+    Dim autr As String = eaFkVdCf4("XORDER.autr")
     Dim autx As Integer
     Dim auty As Integer
     Dim auub As DataTable

@@ -3,8 +3,8 @@ Imports VelnoLia
 ''' <summary>
 ''' The Q&amp;A list (QNAnew) and the goods check-in screen (입출고검수), opened the way the menu opens them
 ''' (util.F독립폼관리 with a new window): their Load now reaches its end, and the window layout each
-''' keeps under its settings key comes back when the screen opens again. The paper order prints on a
-''' copy of its sheet.
+''' keeps under its settings key comes back when the screen opens again; so do the order list's (XORDER)
+''' column widths. The paper order prints on a copy of its sheet.
 ''' </summary>
 Public Class Open2Tests
 
@@ -48,6 +48,31 @@ Public Class Open2Tests
             Assert.Empty(ProgramStart.Thrown)
         Finally
             Done(g)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' XORDER, opened from its menu command, keeps the column widths of its line grid and its order grid under its
+    ''' two layout keys when it closes, and its Load gives them back when it opens again.
+    ''' </summary>
+    <Fact>
+    Public Sub XORDER_닫을때_남긴_두_표의_열폭으로_다시_열린다()
+        Dim fromMenu = Function() As XORDER
+                       ProgramStart.LogIn()
+                       menuGO.F폼실행("XORDER", "XORDER")
+                       Application.DoEvents()
+                       Return Application.OpenForms.OfType(Of XORDER).Single
+                   End Function
+        Dim f As XORDER = fromMenu()
+        f.fpS.Columns(2).Width = 80
+        f.FpGTITS.Columns(1).Width = 70
+        Done(f)
+        f = fromMenu()
+        Try
+            Assert.Equal(80.0F, f.fpS.Columns(2).Width)
+            Assert.Equal(70.0F, f.FpGTITS.Columns(1).Width)
+        Finally
+            Done(f)
         End Try
     End Sub
 
