@@ -469,6 +469,9 @@ Partial Module util
 
         LENS = cPICT.Length
         rPOS = drAT(".", cPICT)
+        ' Format takes "#" and "0" for digits, not the picture's "9": nines before the dot become "#" (a zero whole
+        ' part stays blank, which TRA fills), nines after it "0" (TRA's zero option reworks those zeros).
+        If rPOS = 0 Then cPICT = STRT(cPICT, "9", "#") Else cPICT = STRT(SUBS(cPICT, 1, rPOS), "9", "#") & STRT(SUBS(cPICT, rPOS + 1), "9", "0")
 
         ' Without a dot, the core's last character is replaced by ".". With a dot, any "-" is
         ' removed from the character before the dot onward, so "99.-9" becomes "99.9".

@@ -72,8 +72,8 @@ Public Class Open1Tests
     ''' <summary>
     ''' The tax-invoice top-up dialog, built as Desk특수업종.bt전자충전_Click builds it for a service customer (that
     ''' screen's Load closes it past KEYLIMIT before its grid is set up, so the button can't be reached), has its own
-    ''' table: with the multiplier at 2, the 300 button tops up 600, and the total is the existing amount plus 600 as
-    ''' util.TRA shows it (an existing amount of one digit, the only kind TRA's pictures "0" and "," keep as written).
+    ''' table: with the multiplier at 2, the 300 button tops up 600, and the total is the existing amount plus 600 (util.TRA
+    ''' shows both in full: the pictures "0" and "," are too narrow, so it takes its overflow picture of nines).
     ''' </summary>
     <Fact>
     Public Sub 전자충전창의_300버튼이_배수만큼_충전한다()
@@ -81,7 +81,7 @@ Public Class Open1Tests
         Try
             Dim dlg = New eTAX_Charge
             dlg.Text = "충전창  [ 거래처 ]"
-            dlg.tb기존.Text = util.TRA(util.drVAL("5", True), "0", "원", -1, -1).Trim
+            dlg.tb기존.Text = util.TRA(util.drVAL("5,000", True), "0", "원", -1, -1).Trim
             dlg.tb합계.Text = dlg.tb기존.Text
             dlg.tb비고.Text = ""
             Dim 충전, 합계 As String
@@ -93,8 +93,9 @@ Public Class Open1Tests
                                                              dlg.bt적용.PerformClick()
                                                          End Sub, Sub() Assert.Equal(DialogResult.OK, dlg.ShowDialog()))
             Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal("5000", dlg.tb기존.Text)
             Assert.Equal("600", 충전)
-            Assert.Equal(util.TRA(5 + 600, ",", "", -1, -1).Trim, 합계)
+            Assert.Equal("5600", 합계)
         Finally
             ProgramStart.LogOut()
         End Try
