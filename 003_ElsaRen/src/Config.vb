@@ -62,9 +62,10 @@ Module Config
         conn.Open()                         '연겨열기
         cmd = conn.CreateCommand()
         '-----------------------------------------------------------------------------------
-        Dim ds As OleDbDataReader
+        Dim ds As OleDbDataReader = Nothing
         Dim rtVal As Object
         Dim dataTY As String
+        Try
 
         If newData = "" Then '일게
             ' OLE DB binds positional ? markers, so the parameter names are ignored and only the
@@ -73,13 +74,15 @@ Module Config
             cmd.Parameters.AddWithValue("@field", cField.ToUpper)
             ds = cmd.ExecuteReader()
             ' Only the first matching row is read.
-            ds.Read()
+            Dim hasRow As Boolean = ds.Read()
 
-            dataTY = NullToStr(ds("type"))
+            dataTY = If(hasRow, NullToStr(ds("type")), "")
 
             ' For example, type N with data "12" returns 12. Type L returns True only for the
             ' exact text TRUE, so "true" gives False. Any other type returns the text unchanged.
-            If dataTY = "N" Then
+            If Not hasRow Then
+                rtVal = ""
+            ElseIf dataTY = "N" Then
                 rtVal = NullToNum(ds("data"))
             ElseIf dataTY = "L" Then
                 If NullToStr(ds("data")) = "TRUE" Then
@@ -119,5 +122,9 @@ Module Config
             conn.Close()
             Exit Function
         End If
+        Finally
+            If ds IsNot Nothing Then ds.Close()
+            conn.Close()
+        End Try
     End Function
 End Module
