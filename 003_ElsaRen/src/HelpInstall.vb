@@ -21,10 +21,11 @@ Public Class HelpInstall
     ''' </summary>
     Sub F브라우저(ByVal cid As Integer)
         Cursor = Cursors.WaitCursor
-        Dim help As New QNAhelp
-        help.url = "http://www.vendor.example/comm/board/dr_help.asp?autokey=" & cid
-        help.StartPosition = FormStartPosition.CenterParent
-        help.ShowDialog()
+        Using help As New QNAhelp
+            help.url = "http://www.vendor.example/comm/board/dr_help.asp?autokey=" & cid
+            help.StartPosition = FormStartPosition.CenterParent
+            help.ShowDialog()
+        End Using
         Cursor = Cursors.Arrow
     End Sub
 
