@@ -76,6 +76,7 @@ Partial Public Class SetupWizard
                         ' 2. Calculate the new location
                         xx1 = CInt(Left + ((Width - sigFrm.Width) / 2))
                         yy1 = CInt(Top + ((Height - sigFrm.Height) / 2))
+                        sigFrm.Dispose()
                         sigFrm = SIGN("키락정보를 가져오는중입니다.", 0@, "경영박사 설치 프로그램", False, False)
                         ' 5. Move the new form to the center of its parent form.
                         sigFrm.Location = New Point(xx1, yy1)
@@ -473,6 +474,7 @@ Partial Public Class SetupWizard
                     MsgBox("선택해주세요.", MsgBoxStyle.OkOnly, "경영박사 설치 프로그램")
                     Me.WizardControl1.SelectedPageIndex = 5
                     e.Handled = True
+                    Exit Sub
                 End If
 
                 stack1.Push(5)
@@ -645,6 +647,7 @@ Partial Public Class SetupWizard
                         Dim AT1 As frmKEY = New frmKEY
                         keylockOut = 1
                         AT1.ShowDialog()
+                        AT1.Dispose()
                         If isKeylockOut Then
                             isKeylockOut = False
                             WizardControl1.SelectedPageIndex = 9
@@ -679,6 +682,9 @@ Partial Public Class SetupWizard
                 If is클라이언트 = False Then
                     If BeTable("ITEM") Then is파일압축풀림이완료 = False
                     If is파일압축풀림이완료 = True AndAlso F자료압축풀기() = False Then
+                        Me.WizardControl1.SelectedPageIndex = 9
+                        e.Handled = True
+                        Me.Cursor = Windows.Forms.Cursors.Arrow
                         Exit Sub
                     End If
                 End If
@@ -688,6 +694,9 @@ Partial Public Class SetupWizard
                     ' backslash, as the C:\DrNet\ defaults do.
                     If is파일압축풀림이완료 = True AndAlso is클라이언트 = False AndAlso IO.File.Exists(lbMDB폴더.Text & "dr.mdb") = False Then
                         MsgBox(lbMDB폴더.Text & "dr.mdb가 존재하지 않습니다.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, Title:="경영박사 설치 프로그램 - 설치 실패")
+                        Me.WizardControl1.SelectedPageIndex = 9
+                        e.Handled = True
+                        Me.Cursor = Windows.Forms.Cursors.Arrow
                         Exit Sub
                     End If
 
