@@ -109,7 +109,7 @@ Partial Public Class SetupWizard
                 tb데이타베이스.Text = ""
                 tb아이디.Text = ""
                 tb패스워드.Text = ""
-                cb클라우드.Items.IndexOf(0)
+                cb클라우드.SelectedIndex = 0
                 WizardControl1.SelectedPageIndex = CType(stack1.Pop(), Integer)
                 e.Handled = True
             Case 2
