@@ -277,8 +277,8 @@ Partial Public Class SetupWizard
                     If MsgBox("SQL서버에 " & tb데이타베이스.Text & "이 없습니다." & vbNewLine & tb데이타베이스.Text & "를 생성 하시겠습니까?.", MsgBoxStyle.YesNo, "경영박사 설치 프로그램 - 서버 테스트 실패") = MsgBoxResult.Yes Then
                         Dim cmd As New OleDbCommand
                         Dim Query As String
+                        Dim conn221 As OleDbConnection = Nothing
                         Try
-                            Dim conn221 As OleDbConnection
                             ' Swaps the ";database=name;" segment of SQLOLEconnSTR for ";Initial
                             ' Catalog=master;", since the missing database cannot be the login
                             ' target. Example: ";database=ACC;uid=u" becomes ";Initial
@@ -315,6 +315,8 @@ Partial Public Class SetupWizard
                             conn.Open()       'SQL서버에 연결.
                             is생성 = True
                         Catch ex2 As Exception
+                            cmd.Dispose()
+                            If conn221 IsNot Nothing Then conn221.Dispose()
                             MsgBox("쿼리 실행 작업 에러발생" & vbNewLine & ex2.ToString, MsgBoxStyle.OkOnly)
                             is서버오류 = True
                             Return False : Exit Function
