@@ -35,6 +35,7 @@ Partial Public Class SetupWizard
         Dim sqlCONN1 As SqlConnection
         sqlCONN1 = New SqlConnection(SQLconnStr)
         sqlCONN1.Open()
+        Try
 
         Dim caSQLY2 As ArrayList '년도별 있는 테이블 sqly2 최소로 가진
         Dim is새로설치 As Boolean
@@ -93,6 +94,8 @@ Partial Public Class SetupWizard
 
             Dim colname As String
             colname = ""
+            Dim n실패 As Integer = 0
+            Dim c실패 As String = ""
             For rr As Integer = 0 To URDATA.Rows.Count - 1
                 For jj = 0 To URDATA.Columns.Count - 1
                     colname = drLEFT(URDATA.Columns(jj).Caption, 13)
@@ -106,9 +109,12 @@ Partial Public Class SetupWizard
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    n실패 += 1
+                    If c실패 = "" Then c실패 = ex.Message
                 End Try
                 nBar = rr + 1
             Next
+            If n실패 > 0 Then MsgBox(cTABLE & ": " & n실패 & "/" & URDATA.Rows.Count & vbCrLf & c실패)
             If is_autonumber Then
                 cmd = sqlCONN1.CreateCommand
                 cmd.CommandText = "SET IDENTITY_INSERT " & cTABLE & " OFF"
@@ -117,7 +123,9 @@ Partial Public Class SetupWizard
             pBar.Value = j + 1
             lb퍼센트.Text = TRA(pBar.Value / pBar.Maximum * 100, "999", "N") + "%"
         Next
-        sqlCONN1.Close()
+        Finally
+            sqlCONN1.Close()
+        End Try
         '년도 테이블이 없으면 생성한다.
         MakeYearTable()
 
@@ -258,8 +266,15 @@ Partial Public Class SetupWizard
         Const pds다운파일 As String = "EasyWinFax.zip"
         Const cURL As String = "http://downloads.example/data/pds_usb/net2007/" & pds다운파일
         Me.Cursor = Cursors.WaitCursor
-        Dim cMYWEB As New System.Net.WebClient
-        cMYWEB.DownloadFile(cURL, lb설치폴더.Text & pds다운파일)
+        Try
+            Using cMYWEB As New System.Net.WebClient
+                cMYWEB.DownloadFile(cURL, lb설치폴더.Text & pds다운파일)
+            End Using
+        Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            MsgBox(pds다운파일 & " 다운로드가 안됩니다." & vbCrLf & ex.Message, MsgBoxStyle.Critical, "다운로드 실패")
+            Exit Sub
+        End Try
 
         If IO.File.Exists(lb설치폴더.Text & pds다운파일) = False Then
             Me.Cursor = Cursors.Arrow
@@ -327,7 +342,7 @@ Partial Public Class SetupWizard
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        If (keyData And Keys.Alt) = Keys.Alt AndAlso (keyData And Keys.N) = Keys.N Then
+        If (keyData And Keys.Alt) = Keys.Alt AndAlso (keyData And Keys.KeyCode) = Keys.N Then
             Panel55.Visible = True
             Panel11.Visible = True
             Panel22.Visible = True
