@@ -181,8 +181,8 @@ Partial Public Class SetupWizard
     ''' connection or query fails.
     ''' </summary>
     Function F시계동기화() As Boolean
+        Dim myConn As OleDbConnection = Nothing
         Try
-            Dim myConn As OleDbConnection
             Dim myCommand As OleDbCommand
 
             myConn = New OleDbConnection(HostConnStr)
@@ -195,6 +195,8 @@ Partial Public Class SetupWizard
         Catch ex As Exception
             MsgBox("시계동기화 오류 " + ex.Message)
             Return False
+        Finally
+            If myConn IsNot Nothing Then myConn.Close()
         End Try
     End Function
 
@@ -245,7 +247,8 @@ Partial Public Class SetupWizard
         y.TopMost = True
 
         If is숨기기 Then
-            y.Visible = False
+            y.Opacity = 0
+            y.ShowInTaskbar = False
         End If
 
         If cModal Then
@@ -365,6 +368,7 @@ Partial Public Class SetupWizard
                 Next
                 OLEconn.Close()
             Catch ex As Exception
+                OLEconn.Close()
                 MsgBox(ex.Message)
             End Try
         End If
@@ -463,7 +467,7 @@ Partial Public Class SetupWizard
                 For x = 0 To c년도테이블.Length - 1
                     cTable = c년도테이블(x) + cYY(y)
                     If BeTable(dt, cTable) = False Then
-                        Y생성 = True
+                        If c년도테이블(x) = "ACC" Then Y생성 = True
                         ' TableSource gives the template name whose DDL DBCreate1 produces. Its
                         ' CREATE TABLE clause is then renamed to the year table.
                         cDef = TableSource(cTable)
@@ -477,7 +481,7 @@ Partial Public Class SetupWizard
                         myComm.ExecuteNonQuery()
                     End If
                 Next
-                ' When any table of a year was created, the rows of ACC00 are copied into that
+                ' When a year's ACC table was created, the rows of ACC00 are copied into that
                 ' year's ACC table.
                 If Y생성 Then
                     myComm.CommandText = "insert into ACC" + cYY(y) + " select * from ACC00"
@@ -501,9 +505,13 @@ Partial Public Class SetupWizard
     ''' </summary>
     Private Sub MDB테이블정의()
         Dim myConn As New OleDbConnection(MDBConnStr임시)
+        Dim dt As DataTable
         myConn.Open()
-        Dim dt As DataTable = myConn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
-        myConn.Close()
+        Try
+            dt = myConn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
+        Finally
+            myConn.Close()
+        End Try
         al테이블MDB = New ArrayList
         Dim x, i As Integer
         Dim cTable, cTable고정 As String
@@ -558,6 +566,7 @@ Partial Public Class SetupWizard
 
 
         SQLConn.Open()
+        Try
         dt = SQLConn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
         ' The drop runs before any create, so an existing SQL Server schema is always replaced
         ' entirely.
@@ -579,7 +588,9 @@ Partial Public Class SetupWizard
             myCommSQL = New OleDbCommand(cDefN, SQLConn)
             myCommSQL.ExecuteNonQuery()
         Next
+        Finally
         SQLConn.Close()
+        End Try
 
     End Sub
 End Class
