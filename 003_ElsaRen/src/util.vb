@@ -948,7 +948,7 @@ Module util
     ' 현재 시간(문자열)
     Public Function TIME() As String
         ' The format returns the hour, minutes and seconds of the current moment as text.
-        Return Microsoft.VisualBasic.Format(Now(), "hh:mm:ss")
+        Return Microsoft.VisualBasic.Format(Now(), "HH:mm:ss")
     End Function
 
     ' 시간문자열을 리턴
