@@ -803,8 +803,8 @@ Public Class frm양식변경
                 newrow.Item("항목값") = F원자료
                 ini.dt.Rows.Add(newrow)
             End If
-            FT1 = "FORM_T" + STRZERO(I, 3)
-            FT2 = "FORM_T" + STRZERO(I, 3) + "$ID=" + cID
+            FT1 = "FORM_T" + STRZERO(I, 2)
+            FT2 = "FORM_T" + STRZERO(I, 2) + "$ID=" + cID
             J = ini.dv.Find(FT2)
             If J = -1 Then
                 F원자료 = cfgRead(FT1, "", "sysconfig")
