@@ -285,9 +285,11 @@ Public Class ASP_log
                         FpS.Cells(i, xx격자속성.pos("accept", True, True)).Text = NullToStr(.Item("status"))
                         FpS.Cells(i, xx격자속성.pos("arp", True, True)).Text = NullToStr(.Item("arp"))
                         FpS.Cells(i, xx격자속성.pos("asp", True, True)).Text = NullToStr(.Item("ASP세션"))
+                        FpS.Cells(i, xx격자속성.pos("log_id", True, True)).Text = NullToStr(.Item("log_id"))
+                        FpS.Cells(i, xx격자속성.pos("cmdid", True, True)).Text = NullToStr(.Item("cmd_id"))
 
-                        FpS.Cells(i, xx격자속성.pos("remark", True, True)).Text = .Item("remark")
-                        FpS.Cells(i, xx격자속성.pos("result", True, True)).Text = .Item("result")
+                        FpS.Cells(i, xx격자속성.pos("remark", True, True)).Text = NullToStr(.Item("remark"))
+                        FpS.Cells(i, xx격자속성.pos("result", True, True)).Text = NullToStr(.Item("result"))
 
                         ' Only 12-character dart_id values are looked up in config.aJigwon. When
                         ' the value has another length or the lookup returns "", the dart_id cell
@@ -599,12 +601,12 @@ Public Class ASP_log
             With FpS세부
 
                 Dim sql세부 = ""
-                ' When the row's dart_id cell is blank, the query instead matches logday and
-                ' cmd_id values taken from the cmd table. The first placeholder gets the asp cell
-                ' text and the second the cmdid number.
+                ' When the row's dart_id cell is blank, the query instead matches the row's logday
+                ' and cmd_id. The first placeholder gets the logday cell text and the second the
+                ' cmdid number.
                 If wx.Trim.Length = 0 Then
                     sql세부 = "SELECT * FROM `log`" _
-                            & " WHERE logday = ?" & " and cmd_id in ( select cmd_id from `cmd` where dart_id = ?)"
+                            & " WHERE logday = ?" & " and cmd_id = ?"
                 Else
                     sql세부 = "SELECT * FROM `log` " _
                            & " WHERE dart_id = ? "
@@ -614,8 +616,8 @@ Public Class ASP_log
                 cn세부 = New OleDbConnection(config.SMARTconnStr)
                 da세부 = New OleDbDataAdapter(sql세부, cn세부)
                 If wx.Trim.Length = 0 Then
-                    da세부.SelectCommand.Parameters.AddWithValue("@logday", xHead)
-                    da세부.SelectCommand.Parameters.AddWithValue("@dart_id", i)
+                    da세부.SelectCommand.Parameters.AddWithValue("@logday", FpS.Cells(rw, xx격자속성.pos("logday", True, True)).Text)
+                    da세부.SelectCommand.Parameters.AddWithValue("@cmd_id", i)
                 Else
                     da세부.SelectCommand.Parameters.AddWithValue("@dart_id", wx)
                 End If
@@ -748,6 +750,10 @@ Public Class ASP_log
             ' Loads the actual rows that match both dart_id and cmd_id. Only the first of them is
             ' displayed.
             da.Fill(No사스)
+            If No사스.Rows.Count = 0 Then
+                conn.Close()
+                Exit Sub
+            End If
 
 
             Dim f As New ASP_viewer
