@@ -50,6 +50,7 @@ Public Class ASreport
     Dim Tx1, Tx2, Tx3, Tx4, rr1, rr2, sum1, ssr, sum2 As Decimal
 
     Dim inIT As Boolean = False
+    Dim 조회중단 As Boolean = False
 
 
     Private Sub 화면_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -90,7 +91,10 @@ Public Class ASreport
 
         ' When DemoCheck returns False nothing is reloaded and the tables keep their previous
         ' rows; DemoBun and Tcount bound the loop over cYY tables below.
-        If DemoCheck(RegDate1, Regdate2, DemoBun, Tcount, True) = False Then Exit Sub
+        If DemoCheck(RegDate1, Regdate2, DemoBun, Tcount, True) = False Then
+            Me.Cursor = Cursors.Arrow
+            Exit Sub
+        End If
 
         ' A new fp유틸 is built on every query, and every column index below is looked up by name
         ' through fpU.pos rather than fixed.
@@ -127,27 +131,30 @@ Public Class ASreport
         dt.DefaultView.Sort = "고객코드"
         '데이터 가져오기(옮겨진)
         dbConn.Open()
+        Try
+            da = New OleDbDataAdapter("select *   from 상담", dbConn)
+            da.Fill(dt5)
 
-        da = New OleDbDataAdapter("select *   from 상담", dbConn)
-        da.Fill(dt5)
+            ' Each Fill appends to dt3, so rows from every table from DemoBun to Tcount inclusive end
+            ' up together, filtered by the inclusive 입력일 range.
+            For ii = DemoBun To Tcount
+                strsql = "select * From " & cYY(ii) & _
+                        " where 입력일>=" & RegDate1 & " AND 입력일<=" & Regdate2 & ""
 
-        ' Each Fill appends to dt3, so rows from every table from DemoBun to Tcount inclusive end
-        ' up together, filtered by the inclusive 입력일 range.
-        For ii = DemoBun To Tcount
-            strsql = "select * From " & cYY(ii) & _
-                    "where 입력일>=" & RegDate1 & " AND 입력일<=" & Regdate2 & ""
-
-            da = New OleDbDataAdapter(strsql, dbConn)
-            Try
-                da.Fill(dt3)
-            Catch Ex As Exception
-                Me.Cursor = Cursors.Arrow
-                MsgBox(Ex.Message, MsgBoxStyle.Critical, "DB Error")
-                Me.Close()
-            End Try
-        Next
-
-        dbConn.Close()
+                da = New OleDbDataAdapter(strsql, dbConn)
+                Try
+                    da.Fill(dt3)
+                Catch Ex As Exception
+                    Me.Cursor = Cursors.Arrow
+                    MsgBox(Ex.Message, MsgBoxStyle.Critical, "DB Error")
+                    조회중단 = True
+                    Me.Close()
+                    Exit Sub
+                End Try
+            Next
+        Finally
+            dbConn.Close()
+        End Try
         ' The left joins keep 날리지 rows whose cm_no has no company with gubun '1'; such rows carry
         ' a null cm_name.
         strsql = "select b.cm_name, c.name, a.* From 날리지 a left join company b on b.cm_no=a.cm_no and b.gubun='1' left join users c on c.s_id = a.req_s_id " + _
@@ -159,7 +166,9 @@ Public Class ASreport
         Catch Ex As Exception
             Me.Cursor = Cursors.Arrow
             MsgBox(Ex.Message)
+            조회중단 = True
             Me.Close()
+            Exit Sub
         End Try
 
         Me.Cursor = Cursors.Arrow
@@ -173,6 +182,7 @@ Public Class ASreport
     ''' database trip.
     ''' </summary>
     Private Sub 조회보이기()
+        If fpU Is Nothing OrElse 조회중단 Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
         ' Dropping to zero rows first clears the previous values before the sheet is resized.
@@ -218,7 +228,7 @@ Public Class ASreport
         ' 날리지 rows are matched by company name in column 0, with 관리회원 counted under 실계좌; a row
         ' whose cm_no text is 방문 adds two to 방문건수.
         For i = 0 To dt4.Rows.Count - 1
-            dd = dt4.Rows(i)("cm_name")
+            dd = NullToStr(dt4.Rows(i)("cm_name"))
             dd_temp = NullToStr(dt4.Rows(i)("cm_no"))
             If dd = "관리회원" Then dd = "실계좌"
 
@@ -329,7 +339,7 @@ Public Class ASreport
                 Days.Add(New String() {drLEFT(DTOC4(dd1, False), 7), drLEFT(DTOC4(dd1, False), 7)})
                 회원수.Add(0)
                 상담수.Add(0)
-                dd1 = dd1.AddMonths(1)
+                dd1 = dd1.AddDays(1 - dd1.Day).AddMonths(1)
             End If
         Loop
         ' Each row is counted once, in the first period whose string range contains its date;
