@@ -38,32 +38,36 @@ Public Class AppServer
         Dim reply1 As String = ""
         Dim reply2 As String = ""
         Try
-            Dim server84 As New peltefen1446_84_WS_EOrder.WS_EOrder
+            Using server84 As New peltefen1446_84_WS_EOrder.WS_EOrder
 
-            lb앱서버체크84.Text = drLEFT(TimeStamp, 20) + " " + drLEFT(server84.HelloWorld, 5)
+                lb앱서버체크84.Text = drLEFT(TimeStamp, 20) + " " + drLEFT(server84.HelloWorld, 5)
+            End Using
         Catch ex As Exception
             lb앱서버체크84.Text = drLEFT(TimeStamp, 20) + " 오류"
             lb앱서버체크84.ForeColor = System.Drawing.Color.Red
             Text = "오류"
         End Try
         Try
-            Dim server86 As New peltefen86_1448_WS_EOrder.WS_EOrder
+            Using server86 As New peltefen86_1448_WS_EOrder.WS_EOrder
 
-            lb앱서버체크86.Text = drLEFT(TimeStamp, 20) + " " + drLEFT(server86.HelloWorld, 5)
+                lb앱서버체크86.Text = drLEFT(TimeStamp, 20) + " " + drLEFT(server86.HelloWorld, 5)
+            End Using
         Catch ex As Exception
             lb앱서버체크86.Text = drLEFT(TimeStamp, 20) + " 오류"
             lb앱서버체크86.ForeColor = System.Drawing.Color.Red
             Text = "오류"
         End Try
         Try
-            Dim server87 As New telvadex_1449_WS_EOrder.WS_EOrder
+            Using server87 As New telvadex_1449_WS_EOrder.WS_EOrder
 
-            lb앱서버체크87.Text = drLEFT(TimeStamp, 20) + " " + drLEFT(server87.HelloWorld, 5)
+                lb앱서버체크87.Text = drLEFT(TimeStamp, 20) + " " + drLEFT(server87.HelloWorld, 5)
+            End Using
         Catch ex As Exception
             lb앱서버체크87.Text = drLEFT(TimeStamp, 20) + " 오류"
             lb앱서버체크87.ForeColor = System.Drawing.Color.Red
             Text = "오류"
         End Try
+        webClient.Dispose()
 
     End Function
 
