@@ -12,6 +12,8 @@ Public Class AskMuiltiSaup
     Private Sub AskMuiltiSaup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i, 기본복수공급자 As Integer
 
+        Me.KeyPreview = True
+
         기본복수공급자 = System.Convert.ToInt32(cfg숫자("DEFAULTMSAUP", 0, ""))
 
         F복수공급자컨트롤제어(cb복수공급자선택)
