@@ -20,7 +20,7 @@ Public Class AskOrderID
         ' message, as does either box reading zero.
         If (tb전표번호범위시작.Text.Trim + tb전표번호범위끝.Text.Trim).Length > 0 Then
             If drVAL(tb전표번호범위시작.Text, True) > drVAL(tb전표번호범위끝.Text, True) Or drVAL(tb전표번호범위시작.Text, True) = 0 Or drVAL(tb전표번호범위끝.Text, True) = 0 Then
-                MsgBox("전표번호범위시작/끝을 다시 검토해주세요.") : tb전표번호범위끝.Focus() : Exit Sub
+                MsgBox("전표번호범위시작/끝을 다시 검토해주세요.") : If Me.DialogResult = Windows.Forms.DialogResult.OK Then e.Cancel = True : tb전표번호범위끝.Focus() : Exit Sub
             End If
         End If
     End Sub
