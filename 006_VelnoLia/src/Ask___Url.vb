@@ -13,6 +13,7 @@ Public Class Ask이미지Url
 
         '이 호출은 Windows Form 디자이너에 필요합니다.
         InitializeComponent()
+        Me.KeyPreview = True
 
     End Sub
 
