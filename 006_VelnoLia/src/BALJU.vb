@@ -249,18 +249,20 @@ Public Class BALJU
         IpgoS1 = DTOC(dt입고1.Value, False, 0)
         IpgoS2 = DTOC(dt입고2.Value, False, 0)
         If config.DemoCheck(IpgoS1, IpgoS2, GL3, GR3, True) = False Then Exit Sub
+        If DR2 IsNot Nothing AndAlso Not DR2.IsClosed Then DR2.Close()
+        CH2.Close()
         CH2.Open()
         CM2 = CH2.CreateCommand
         F거래처 = New Integer() {}
         WHERE거래처 = ""
         If lb거래처전체출력.Visible = False Then
             If ck개별거래처.Checked = True And FCODE거래처 > 0 Then
-                CM2.CommandText = " SELECT DISTINCT(거래처코드) FROM nHead WHERE 거래처코드 = " & FCODE거래처
+                CM2.CommandText = " SELECT DISTINCT(거래처코드), 상호 FROM nHead WHERE 거래처코드 = " & FCODE거래처
             Else
                 garr = MainUt.NTXSEL("", cb거래처정렬.SelectedIndex + 1, tb거래처시작범위.Text, tb거래처끝범위.Text)
                 TXTPART2 = garr(0)
                 TITLE범위 = garr(2)
-                CM2.CommandText = " SELECT DISTINCT(거래처코드) FROM nHEAD WHERE " & TXTPART2
+                CM2.CommandText = " SELECT DISTINCT(거래처코드), 상호 FROM nHEAD WHERE " & TXTPART2
             End If
             DR2 = CM2.ExecuteReader
             Do While DR2.Read
@@ -289,15 +291,15 @@ Public Class BALJU
             TXTPART3 = garr(2)
             TITLE범위 = garr(3)
             If ck개별품목.Checked = True And FCODE품목 > 0 Then
-                CM2.CommandText = " SELECT Dummy, 대분류 * 100 + 중분류 as 대중분류 FROM NITEM WHERE 상품코드 = " & TXTPART1 & " AND Dummy <> 'D' AND 대중분류 = " & FCODE품목
+                CM2.CommandText = " SELECT Dummy, 대분류 * 100 + 중분류 as 대중분류, 상품코드, 상품명 FROM NITEM WHERE 상품코드 = " & TXTPART1 & " AND Dummy <> 'D' AND 대중분류 = " & FCODE품목
             Else
-                CM2.CommandText = " SELECT Dummy, 대분류 * 100 + 중분류 as 대중분류 FROM NITEM WHERE 상품코드 = " & TXTPART1 & " AND Dummy <> 'D' AND (" & TXTPART2 & ") AND " & TXTPART3
+                CM2.CommandText = " SELECT Dummy, 대분류 * 100 + 중분류 as 대중분류, 상품코드, 상품명 FROM NITEM WHERE 상품코드 = " & TXTPART1 & " AND Dummy <> 'D' AND (" & TXTPART2 & ") AND " & TXTPART3
             End If
             DR2 = CM2.ExecuteReader
             Do While DR2.Read
                 If MainUt.PART_FOUND(CInt(DR2("Dummy")), CInt(DR2("대중분류"))) = True Then
                     AADD(Fitem, CInt(DR2("대중분류")))
-                    s품목명 = CStr(DR2("상품코드") + " " + DR2("상품명"))
+                    s품목명 = CStr(DR2("상품코드") & " " & DR2("상품명"))
                 End If
             Loop
             DR2.Close()
@@ -488,7 +490,7 @@ Public Class BALJU
                     Case 9
                         frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("기준번호", True)).Text = NullToStr(dt.Rows(i)("주문NO"))
                 End Select
-                If CDbl(tb소계.Text) > 0 Then frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("상품설명", True)).Text = drLEFT(frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("상품설명", True)).Text, CInt(tb소계.Text))
+                If Val(tb소계.Text) > 0 Then frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("상품설명", True)).Text = drLEFT(frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("상품설명", True)).Text, CInt(Val(tb소계.Text)))
                 frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("거래처코드", True)).Text = NullToStr(dt.Rows(i)("거래처코드"))
                 frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("상호", True)).Text = s상호
                 frmPRINT.fpS.Cells(GORDER, frmPRINT.pos("대분류명", True)).Text = NullToStr(dt.Rows(i)("대분류명"))
