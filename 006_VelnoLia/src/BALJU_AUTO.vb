@@ -236,6 +236,7 @@ Public Class BALJU_AUTO
         ' One connection serves every query of the load and is closed after pricing.
         Dim cn As OleDbConnection = New OleDbConnection(config.ConnStr)
         cn.Open()
+        Try
         ' Must run before the loop: it loads the tables, the stock figures and the f_print and
         ' fps단가금액 sheets that F발주율적용 reads.
         ds사원정비(cn)
@@ -478,7 +479,9 @@ Public Class BALJU_AUTO
 
 
         ' All queries of the load are done, so the connection is closed before sorting.
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         ' Final order by three keys, all ascending, using the default comparer.
         Dim ar() As FarPoint.Win.Spread.SortInfo
@@ -629,7 +632,7 @@ Public Class BALJU_AUTO
     ''' <summary>
     ''' Creates purchase slips: checks the employee, validates and counts checked rows, asks for
     ''' confirmation, sorts, then groups consecutive checked rows with a positive order quantity by
-    ''' supplier and writes one slip per group. The form closes afterwards.
+    ''' supplier and writes one slip per group. The form closes afterwards, unless a slip fails.
     ''' </summary>
     Private Sub bt발주전표작성_Click(sender As Object, e As EventArgs) Handles bt발주전표작성.Click
         Dim cn As OleDbConnection
@@ -680,6 +683,7 @@ Public Class BALJU_AUTO
         Me.Cursor = Cursors.WaitCursor
 
         cn = New OleDbConnection(config.ConnStr)
+        Try
         cn.Open()
         ' From here idx거래처 counts slips instead of checked rows.
         idx거래처 = 0
@@ -694,8 +698,8 @@ Public Class BALJU_AUTO
                     ' one with one line for 8, and the count shown at the end is 2.
                     If row <> 거래처 Then
                         If 선택거래처.Count > 0 Then
+                            If Not F케이블_직전표(cn, 선택거래처) Then Exit Sub
                             idx거래처 += 1
-                            F케이블_직전표(cn, 선택거래처)
                         End If
                         거래처 = row
                         선택거래처 = New ArrayList
@@ -708,11 +712,13 @@ Public Class BALJU_AUTO
         Next
         ' The last group is still pending after the loop and is written here.
         If 선택거래처.Count > 0 Then
+            If Not F케이블_직전표(cn, 선택거래처) Then Exit Sub
             idx거래처 += 1
-            F케이블_직전표(cn, 선택거래처)
         End If
-        cn.Close()
-        Me.Cursor = Cursors.Arrow
+        Finally
+            cn.Close()
+            Me.Cursor = Cursors.Arrow
+        End Try
         MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(86378), MsgBoxStyle.Information, idx거래처 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(86404))
 
         Me.Close()
@@ -721,8 +727,9 @@ Public Class BALJU_AUTO
     ''' Writes one slip for the grid rows whose indexes are in 선택: takes a new slip number for the
     ''' picker date, inserts one line per row with a single reused command, then opens the slip
     ''' through TIOSHEET, saves it and applies F전표보호. Every line gets the supplier of the first row.
+    ''' Answers False, without saving the slip, when an insert fails.
     ''' </summary>
-    Private Sub F케이블_직전표(cn As OleDbConnection, ByVal 선택 As ArrayList)
+    Private Function F케이블_직전표(cn As OleDbConnection, ByVal 선택 As ArrayList) As Boolean
         Dim frm As TIOSHEET = New TIOSHEET()
         Dim i As Integer
         Dim cm As OleDbCommand
@@ -786,11 +793,11 @@ Public Class BALJU_AUTO
                 Try
                     cm.ExecuteNonQuery()
                 Catch ex As Exception
-                    ' On a failed insert the error is shown and the method returns before the slip
+                    ' On a failed insert the error is shown and the caller is told before the slip
                     ' is loaded and saved; lines inserted earlier in this group remain in the
                     ' database.
                     MsgBox(ex.Message & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(87242))
-                    Exit Sub
+                    Return False
                 End Try
             End If
         Next
@@ -805,8 +812,9 @@ Public Class BALJU_AUTO
         fr.F전표보호(cn, True)
         frm.Dispose()
         fr.Dispose()
+        Return True
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Prepares what the expansion needs: the hidden f_print form and its columns, the off-screen
@@ -919,6 +927,7 @@ Public Class BALJU_AUTO
                 거래처 = dr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(88240))
             Else
                 dr.Close()
+                f_print.fp.Sheets(0).RowCount = 0
                 Exit Sub
             End If
         End While
