@@ -127,7 +127,10 @@ Public Class BALJU_AUTO2
 
         ' A single connection serves the three reads and is closed once the order query is filled.
         Dim cn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
+        Dim dt주문 As New DataTable
+        Dim i As Integer
         cn.Open()
+        Try
 
         da = New System.Data.OleDb.OleDbDataAdapter(ed("90500"), cn)
         dt = New DataTable
@@ -140,10 +143,10 @@ Public Class BALJU_AUTO2
 
         ' 모측sql comes from the caller, so its column set must include every field named below.
         da = New System.Data.OleDb.OleDbDataAdapter(모측sql, cn)
-        Dim dt주문 As New DataTable
-        Dim i As Integer
         da.Fill(dt주문)
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         '------------------------------------
         'sort을 위해 구분을 ArrayList에 담는다
@@ -565,6 +568,7 @@ Public Class BALJU_AUTO2
                     ' and the reload and save below are skipped, and the caller goes on to the
                     ' next batch.
                     MsgBox(ex.Message & ed("92398"))
+                    cs발주.Dispose()
                     Exit Sub
                 End Try
             End If
@@ -578,8 +582,8 @@ Public Class BALJU_AUTO2
         o전표.SaveData(False, False)
         o전표.F전표보호(cn, True)
 
-        ' Both TIOSHEET instances are disposed only on the success path; the error exit above
-        ' returns before this.
+        ' Both TIOSHEET instances are disposed here on the success path; the error exit above
+        ' disposes cs발주 before it returns.
         cs발주.Dispose()
         o전표.Dispose()
 
