@@ -67,6 +67,7 @@ Partial Public Class BARCODE
             ' FileMode.Create truncates any existing file, so each click writes a fresh file
             ' holding only this run's labels.
             out = New FileStream(XDIR & gl(108610), FileMode.Create)
+            Try
             With New BinaryWriter(out)
                 cnn1 = New OleDbConnection(ConnStr)
                 SQL = gl(108628)
@@ -161,9 +162,11 @@ Partial Public Class BARCODE
                 '------------------------------------------------------------------------------------------------------------------------
                 .Close()
             End With
+            Finally
             ' The stream is closed after the writer so that all bytes are flushed before the file
             ' is copied.
             out.Close()
+            End Try
 
             ' Passing True overwrites an existing destination file.
             File.Copy(XDIR & gl(109904), XDIR & gl(109922), True)
