@@ -116,6 +116,7 @@ Partial Public Class BARCODE
             F_PREVIEW.ShowDialog()
 
         End If
+        F_PREVIEW.Dispose()
 
     End Sub
 
@@ -234,6 +235,7 @@ Partial Public Class BARCODE
             F_PREVIEW.ShowDialog()
 
         End If
+        F_PREVIEW.Dispose()
 
     End Sub
 
