@@ -222,6 +222,7 @@ Partial Public Class BARCODE
         Else
             preView.ShowDialog()
         End If
+        preView.Dispose()
 
     End Sub
 
@@ -302,7 +303,7 @@ Partial Public Class BARCODE
                         For i = 1 To .RowCount - 1
 
                             If .Cells(i, 0).Text.Trim = "" And .Cells(i, 1).Text.Trim = "" Then
-                                .RowCount = i + 1
+                                .RowCount = i
                                 Exit For
                             End If
 
