@@ -67,7 +67,7 @@ Partial Public Class BARCODE
         adp = New System.Data.OleDb.OleDbDataAdapter(sSQL, cn)
         dt = New System.Data.DataTable
         adp.Fill(dt)
-        dt.DefaultView.Sort = "약품.표준코드"
+        dt.DefaultView.Sort = "일련번호"
         ' New rows are appended after the rows already in the grid; nToRow is the first row to
         ' fill.
         nToRow = fpS.RowCount
@@ -106,7 +106,7 @@ Partial Public Class BARCODE
                 c매장재고.F지점현재고산출(cn, sJIGARR)
                 ' Sorting groups each drug's rows together, which the forward scan below relies
                 ' on.
-                dt매장.DefaultView.Sort = "처방상세.약명"
+                dt매장.DefaultView.Sort = "처방상세.약품코드"
             End If
 
 
