@@ -37,7 +37,7 @@ Partial Public Class BARCODE
         ' The options string has a fixed layout that Load reads back by position: 1 flag, 2–3
         ' first format index, 4–6 left margin, 7–8 second format index, 9–58 five 10-character
         ' blocks, 59–73 five 3-character blocks, and 74 a flag.
-        aa = "" : aa = aa & StrIF(ck즉시인쇄.Checked, "N", "Y")
+        aa = "" : aa = aa & StrIF(ck즉시인쇄.Checked, "Y", "N")
         aa = aa & STRZERO(cb바코드1_양식.SelectedIndex, 2)
         aa = aa & ASPACE(tb바코드1왼쪽여백.Text.Trim, 3)
         aa = aa & STRZERO(cb바코드2_양식.SelectedIndex, 2)
@@ -53,7 +53,7 @@ Partial Public Class BARCODE
         aa = aa & ASPACE(SUBS(ars(2), 11, 3), 3)
         aa = aa & ASPACE(SUBS(ars(3), 11, 3), 3)
         aa = aa & ASPACE(SUBS(ars(4), 11, 3), 3)
-        aa = aa & StrIF(ck줄바꿈인식.Checked, "N", "Y")
+        aa = aa & StrIF(ck줄바꿈인식.Checked, "Y", "N")
         ' As with geometry, asj is written only when the string differs from the one read in Load.
         If asl <> aa Then cfg(asj, aa)
 
