@@ -110,6 +110,7 @@ Partial Public Class BARCODE
         Form.is중간범위인쇄 = True
         ' ShowDialog is modal, so the renumbering below only runs after the preview is closed.
         Form.ShowDialog()
+        Form.Dispose()
 
         ' Fills cells 1..13 by 1..5 with a running count, row by row, prefixed by sp. xx starts at
         ' 0, so cell (1,1) gets 1, cell (2,1) gets 6 and cell (13,5) gets 65.
@@ -256,7 +257,7 @@ Partial Public Class BARCODE
                 출고번호 = al품목코드기억(i)
                 sql = sql & 출고번호 & ", "
             Next
-            sql = "SELECT " & drLEFT(sql, sql.Length - 1) & ") "
+            sql = "SELECT " & drLEFT(sql, sql.Length - 2) & ") "
 
             Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
             Dim da As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(sql, cn) : Dim LcmDs As New DataTable()
