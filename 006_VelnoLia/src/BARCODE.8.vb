@@ -112,6 +112,7 @@ Partial Public Class BARCODE
         strFieldBAL = strTITLES(2)
         strFindLocJIGIDX = strTITLES(3)
         conn = New OleDbConnection(config.ConnStr)
+        Try
         conn.Open()
         If strITEMCODE2 = "" Then
             ' Padding the end code lets codes that begin with the typed end text fall inside the
@@ -124,7 +125,7 @@ Partial Public Class BARCODE
         ' OleDb binds the ? placeholders by position, so the two AddWithValue calls must stay in
         ' this order; their names are not used for matching. strFieldBAL is placed into the SQL
         ' text as it stands.
-        Dim strSQLstring As String = "SELECT PART,X품목코드,X품목명,X단위,X단가,X인덱스,X공급받는자전화,X공급받는자사업자번호,X공급받는자메모 FROM 품목 WHERE X품목코드 >= ? AND  X품목코드 <= ?   ORDER BY " & strFieldBAL
+        Dim strSQLstring As String = "SELECT PART,X품목코드,X품목명,X단위,X단가,X단가1,X단가2,X단가3,X단가4,X단가5,X단가6,X인덱스,X공급받는자전화,X공급받는자사업자번호,X공급받는자메모 FROM 품목 WHERE X품목코드 >= ? AND  X품목코드 <= ?   ORDER BY " & strFieldBAL
         adtMAS = New OleDb.OleDbDataAdapter(strSQLstring, conn)
         adtMAS.SelectCommand.Parameters.AddWithValue("@ITEMCODE1", If(strITEMCODE1, ""))
         adtMAS.SelectCommand.Parameters.AddWithValue("@ITEMCODE2", If(strITEMCODE2, ""))
@@ -171,12 +172,12 @@ Partial Public Class BARCODE
         If m_nSTOCKTYPE = 2 Or m_nSTOCKTYPE = 3 Then
             ' Groups this year's 매장재고 rows that have an empty baljunno and belong to the chosen
             ' branches by PART, using the year of config.x가상시계.
-            adtMAS = New OleDb.OleDbDataAdapter("SELECT AVG(금액) AS 금액, PART, MAX(지점) FROM 매장재고   WHERE X년 = '" & UTIL.cYY(config.x가상시계.Year) & "' AND baljunno ='' and [지점] in (" & strJIGJUM & ") GROUP BY PART ", conn)
+            adtMAS = New OleDb.OleDbDataAdapter("SELECT AVG(금액) AS 금액, PART, 지점 FROM 매장재고   WHERE X년 = '" & UTIL.cYY(config.x가상시계.Year) & "' AND baljunno ='' and [지점] in (" & strJIGJUM & ") GROUP BY PART, 지점 ", conn)
             tblBAL2 = New DataTable : adtMAS.Fill(tblBAL2)
             Dim o매장재고 = New C매장재고(tblBAL2)
             ' Sorting by PART first makes Find(nPART) land on the first row of a part and keeps
             ' that part's rows next to each other, which the forward scan below relies on.
-            o매장재고.F지점현재고산출(conn, strJIGJUM) : tblBAL2.DefaultView.Sort = "PART ASC, MAX(지점) ASC"
+            o매장재고.F지점현재고산출(conn, strJIGJUM) : tblBAL2.DefaultView.Sort = "PART ASC, 지점 ASC"
         End If
 
         'KEY MAS 3-마스터의 코드를 루프 
@@ -238,8 +239,8 @@ Partial Public Class BARCODE
                     If X_STOCKVALUE > 0 Then
                         fpS.Cells(intFindMAS, fp유틸.pos("수량", True, True)).Text = UTIL.TRA(X_STOCKVALUE, "#,###,###,###,###,##0", , -1, -1)
                     End If
-                    fpS.Cells(intFindMAS, fp유틸.pos("공급받는자전화", True, True)).Text = .Item("X공급받는자전화")
-                    fpS.Cells(intFindMAS, fp유틸.pos("공급받는자사업자번호", True, True)).Text = .Item("X공급받는자사업자번호")
+                    fpS.Cells(intFindMAS, fp유틸.pos("공급받는자전화", True, True)).Text = UTIL.NullToStr(.Item("X공급받는자전화"))
+                    fpS.Cells(intFindMAS, fp유틸.pos("공급받는자사업자번호", True, True)).Text = UTIL.NullToStr(.Item("X공급받는자사업자번호"))
                     fpS.Cells(intFindMAS, fp유틸.pos("공급받는자메모", True, True)).Text = UTIL.NullToStr(.Item("X공급받는자메모"))
 
                     ' Cleared on every search because the sheet rows are reused from the previous
@@ -296,7 +297,10 @@ Partial Public Class BARCODE
             End With
         Next
 
-        conn.Close()
+        Finally
+            conn.Close()
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+        End Try
 
         fpS.RowCount = intFindMAS + 1
 
