@@ -92,7 +92,7 @@ Partial Public Class BARCODE
         발주수량 = New ArrayList
 
         ' A second pass over the same selected rows builds, per customer name, the total of their
-        ' 거래처순번 values; that total, not the order quantity, becomes the denominator.
+        ' order quantities; that total, the number of label rows, becomes the denominator.
         For r = 0 To fpS.RowCount - 1
             NUM = drVAL(fpS.Cells(r, f.pos(CS_발주수량, True, True)).Text, True)
             If fpS.Cells(r, f.pos(CS_선택, True, True)).Value = True And NUM >= 1 Then
@@ -103,9 +103,9 @@ Partial Public Class BARCODE
                 ROW = 거래처행.IndexOf(거래처명)
                 If ROW = -1 Then
                     거래처행.Add(거래처명)
-                    발주수량.Add(거래처순)
+                    발주수량.Add(NUM)
                 Else
-                    발주수량(ROW) += 거래처순
+                    발주수량(ROW) += NUM
                 End If
             End If
         Next
@@ -264,6 +264,7 @@ Partial Public Class BARCODE
 
         ' The connection is opened before the branch lookup, which reuses it.
         cn = New OleDbConnection(ConnStr)
+        Try
         cn.Open()
 
         '//////////////
@@ -300,7 +301,9 @@ Partial Public Class BARCODE
         da = New OleDbDataAdapter(SQL, cn)
         dt = New DataTable
         da.Fill(dt)
+        Finally
         cn.Close()
+        End Try
         ' Only the current rows are visible through the view, and they are unaffected by the
         ' branch filter.
         v상품 = New DataView(dt)
