@@ -70,7 +70,7 @@ Partial Public Class BUGA
             this_End = Val(SUBS(this_Data, 1, 2))    ' 필드 남은 수
             ' CHK_FORM checks the count against the last row index of arrFIELD; on False the click
             ' ends with the form already registered.
-            If CHK_FORM(this_End, arrFIELD.GetUpperBound(0), this_Data, "") = False Then Exit Sub
+            If CHK_FORM(this_End, arrFIELD.GetUpperBound(0), this_Data, "") = False Then Me.Cursor = Cursors.Default : Exit Sub
 
             ' One row per chosen field, with five slots indexed 0 to 4.
             ReDim F.spFIELD(this_End - 1, 4)
