@@ -161,6 +161,7 @@ Partial Public Class BUGA
 
         ' Syncing happens only in the two modes that include electronic invoices. It runs before
         ' the main query, so the listing reads the synced records.
+        Try
         If rd전자계산포함전체.Checked OrElse rd전자계산서만.Checked Then
 
 
@@ -193,6 +194,10 @@ Partial Public Class BUGA
 
 
         End If
+        Catch
+            conn.Close()
+            Throw
+        End Try
 
         ' Always appended, whatever the mode: a config-supplied SQL piece wrapped between two
         ' fixed fragments.
