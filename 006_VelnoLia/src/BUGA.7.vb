@@ -31,9 +31,8 @@ Partial Public Class BUGA
         Dim keyPrev, keyCur As String, iStart As Integer
         Dim nAmt1, nAmt2 As Decimal
 
-        ' HJflag is picked from the output-mode radio buttons and svHAJO_JAN and is appended to
-        ' the query text below; if none of the three buttons is checked it keeps whatever value it
-        ' already had.
+        ' HJflag is picked from the output-mode radio buttons and svHAJO_JAN; if none of the three
+        ' buttons is checked it keeps whatever value it already had.
         If rd동시출력.Checked Then
             If svHAJO_JAN = 1 Then
                 HJflag = "(갑지)"
@@ -64,7 +63,7 @@ Partial Public Class BUGA
                     + ",sum(합지부가세) as 합지부가세,업체코드,공급사,품목명,적요,구분,전표일부," _
                     + "합지박수,계산서여부,발생구분,합지물량,건별 " _
                     + "from " + hj_test
-            hj_test = hj_test + "where 거래처=? and 전표일부 like ? " + s추가조건 + HJflag _
+            hj_test = hj_test + "where 거래처=? and 전표일부 like ? " + s추가조건 + " " _
                     + "Group by 적요,합지번호,전표번호,업체코드,공급사,품목명,구분,전표일부,합지박수,계산서여부,발생구분,합지물량,건별  "
             Try
                 da = New OleDbDataAdapter(hj_test, Conn)
