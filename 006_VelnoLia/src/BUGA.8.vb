@@ -78,7 +78,7 @@ Partial Public Class BUGA
 
     Private Sub bfe(ByVal a As Object, ByVal b As System.EventArgs) Handles bt양식변경.Click
         ' The dialog is shown modally, so this form waits until it closes.
-        Dim oParent As New frm양식변경(47) : Call oParent.ShowDialog()
+        Using oParent As New frm양식변경(47) : Call oParent.ShowDialog() : End Using
     End Sub
 
     Private Sub bff(ByVal a As Object, ByVal b As System.EventArgs) Handles tb거래처.TextChanged
