@@ -113,11 +113,14 @@ Partial Public Class BackUpHomePage
         StrCon = config.SMARTconnStr
         cn = New System.Data.OleDb.OleDbConnection(StrCon)
         cn.Open()
-        Cmd = cn.CreateCommand
-        Cmd.CommandType = CommandType.Text
-        Cmd.CommandText = "Update DRDR01M0 set co_code='" & fn상태 & "'where row_id = '01'"
-        Cmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            Cmd = cn.CreateCommand
+            Cmd.CommandType = CommandType.Text
+            Cmd.CommandText = "Update DRDR01M0 set co_code='" & fn상태 & "'where row_id = '01'"
+            Cmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
         ' The batch file is started without waiting for it to finish. The update above has already
         ' run by this point.
         Process.Start("cmd.exe", "/c drwebstop.bat")
@@ -320,7 +323,11 @@ Partial Public Class BackUpHomePage
                 addAddParam(dt_local(cnt1), cm입력, dt_전체.Rows(cnt_row))
 
                 cm입력.CommandText = sql_insert
-                cm입력.ExecuteNonQuery()
+                Try
+                    cm입력.ExecuteNonQuery()
+                Catch ex As Exception
+                    F에러리포트(ex.Message & vbCrLf & Me.mini전체백업대상(cnt1), "", False)
+                End Try
             Next
         Next
 
@@ -391,7 +398,9 @@ Partial Public Class BackUpHomePage
 
             If DataType = "Byte[]".ToUpper Then
                 cm.Parameters.Add("@" & ColName, System.Data.OleDb.OleDbType.VarChar, Col.MaxLength)
-            ElseIf DataType = "Boolean".ToUpper OrElse DataType = "int".ToUpper Then
+            ElseIf DataType = "String".ToUpper Then
+                cm.Parameters.Add("@" & ColName, System.Data.OleDb.OleDbType.VarWChar, Col.MaxLength)
+            ElseIf DataType = "Boolean".ToUpper OrElse DataType = "Int32".ToUpper Then
                 cm.Parameters.Add("@" & ColName, System.Data.OleDb.OleDbType.Integer, 4, 0)
             ElseIf DataType = "Decimal".ToUpper Then
                 cm.Parameters.Add("@" & ColName, System.Data.OleDb.OleDbType.[Decimal], 17, 4)
@@ -447,18 +456,18 @@ Partial Public Class BackUpHomePage
                 ' backup they keep CHAR with their source MaxLength.
                 If Col.MaxLength > 255 AndAlso _
                     Me.bt_종료클릭 = False Then
-                    sql += "Memo,"
+                    sql += "Memo"
                     GoTo ColNext
                 End If
-                sql += "CHAR(" & Col.MaxLength & "),"
+                sql += "CHAR(" & Col.MaxLength & ")"
                 GoTo ColNext
-            ElseIf DataType = "Boolean".ToUpper OrElse DataType = "int".ToUpper Then
-                sql += "INT,"
+            ElseIf DataType = "Boolean".ToUpper OrElse DataType = "Int32".ToUpper Then
+                sql += "INT"
                 GoTo ColNext
             ElseIf DataType = "Decimal".ToUpper Then
-                sql += "DECIMAL,"
+                sql += "DECIMAL"
             ElseIf DataType = "DateTime".ToUpper Then
-                sql += "DATETIME,"
+                sql += "DATETIME"
             ElseIf DataType = "UNKNOWN".ToUpper Then
                 sql += "memo"
             Else
@@ -644,7 +653,11 @@ cnEnd:
                 For cnt_row = 0 To dt_local.Rows.Count - 1
                     addAddParam(dt_전체(tbCnt), cm전체백업, dt_local.Rows(cnt_row))
                     cm전체백업.CommandText = sql_조건
-                    cm전체백업.ExecuteNonQuery()
+                    Try
+                        cm전체백업.ExecuteNonQuery()
+                    Catch ex As Exception
+                        F에러리포트(ex.Message & vbCrLf & Me.mini전체백업대상(tbCnt), "", False)
+                    End Try
                 Next
                 If boTrue = True Then
 
@@ -721,6 +734,7 @@ cnEnd:
         lb처리량.Text = ""
         ListView1.Items.Clear()
 
+        Try
         For cnt_field As Integer = 0 To Me.mini백업대상.Length - 1
             Dim 상태, 상태후 As String
             Dim cnt_row As Integer
@@ -887,7 +901,7 @@ cnEnd:
                                 Case "dract02t", "dral02t0", "hish01t9", "hish03t9", "kszv47t0"
                                     WORK_NO = CStr(row("WRK_NO"))
                                     상태 = CStr(row("WRK_FG"))
-                                    비고 = CStr(row("REMARK"))
+                                    비고 = NullToStr(row("REMARK"))
                                 Case "ksfo03t0"
                                     WORK_NO = CStr(row("WRK_NO"))
                                     상태 = ""
@@ -991,8 +1005,8 @@ cnEnd:
                                     Case "price", "amt"
                                         If NullToNum(dt_update.DefaultView(row_cnt)(cnt_col)) >= NullToNum(rowView(cnt_col)) Then
                                             bo행수정 = True
-                                            dt_update.DefaultView(row_cnt)(cnt_col) = rowView(cnt_col)
                                             변경로그 = 변경로그 & (dt.Columns(cnt_col).ColumnName & "변경전(A) " & dt_update.DefaultView(row_cnt)(cnt_col) & "→ 변경후(B) " & rowView(cnt_col) & " ")
+                                            dt_update.DefaultView(row_cnt)(cnt_col) = rowView(cnt_col)
                                         End If
                                     Case Else
                                         변경로그 = 변경로그 & (dt.Columns(cnt_col).ColumnName & "변경전(A) " & dt_update.DefaultView(row_cnt)(cnt_col) & "→ 변경후(B) " & rowView(cnt_col) & " ")
@@ -1021,13 +1035,13 @@ cnEnd:
                             WORK_NO = CStr(rowView("WRK_NO"))
                             상태 = CStr(rowView("WRK_FG"))
                             비고 = NullToStr(rowView("REMARK"))
-                            상태후 = CStr(dt_update.DefaultView(row_cnt)("WRK_FG"))
+                            상태후 = NullToStr(dt_update.DefaultView(row_cnt).Row("WRK_FG", DataRowVersion.Original))
                             dt_update.DefaultView(row_cnt)("WRK_FG") = rowView("WRK_FG")
                         Case "dract02t", "dral02t0", "hish01t9", "hish03t9", "kszv47t0"
                             WORK_NO = CStr(rowView("WRK_NO"))
                             상태 = CStr(rowView("WRK_FG"))
-                            비고 = CStr(rowView("REMARK"))
-                            상태후 = CStr(dt_update.DefaultView(row_cnt)("WRK_FG"))
+                            비고 = NullToStr(rowView("REMARK"))
+                            상태후 = NullToStr(dt_update.DefaultView(row_cnt).Row("WRK_FG", DataRowVersion.Original))
                             dt_update.DefaultView(row_cnt)("WRK_FG") = rowView("WRK_FG")
                         Case "ksfo03t0"
                             WORK_NO = CStr(rowView("WRK_NO"))
@@ -1121,6 +1135,9 @@ cnEnd:
             nActCNT = nActCNT + 1
 
         Next
+        Finally
+            cn백업.Close()
+        End Try
 
         ' The completion flag and timestamp are written even when the run ended early through Exit
         ' For.
