@@ -198,6 +198,7 @@ Partial Public Class BackupSQL
 
 
         Dim imsi As Integer = Application.StartupPath.LastIndexOf("DISK\BAK")
+        If imsi < 0 Then imsi = Application.StartupPath.Length
         ' The path is the drive letter, "\BACKUPS\", the current year and the part of the startup
         ' path from its last "DISK\BAK" onward, so a startup path ending in "DISK\BAK1" yields a
         ' folder ending in "DISK\BAK1\".
