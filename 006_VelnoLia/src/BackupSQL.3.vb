@@ -37,13 +37,13 @@ Partial Public Class BackupSQL
             apos_IN = DBInsert1(TNAME)
 
             ' The insert text is cut at the drAT position of asInsert to add the percentrat
-            ' column, then cut again at awVALUES to add the literal 100 as its value.
+            ' column, then cut again at awVALUES to add a placeholder for its value.
             If drAT(asFld.C.ToUpper, CREATE_SQL.ToUpper, False) > 0 Then '의료급여일 경우
                 j = drAT(asInsert, apos_IN, False)
                 apos_IN = SUBS(apos_IN, 1, j) & CR & "(percentrat," & SUBS(apos_IN, j + 1, 10000000)
 
                 j = drAT(awVALUES, apos_IN, False)
-                apos_IN = SUBS(apos_IN, 1, j) & CR & "(100," & SUBS(apos_IN, j + 1, 10000000)
+                apos_IN = SUBS(apos_IN, 1, j) & CR & "(?," & SUBS(apos_IN, j + 1, 10000000)
             End If
 
             cmdINSERT = aam.CreateCommand
@@ -52,7 +52,7 @@ Partial Public Class BackupSQL
 
             cmdINSERT.Parameters.Clear()
             If drAT(asFld.C.ToUpper, CREATE_SQL.ToUpper, False) > 0 Then '의료급여일 경우
-                cmdINSERT.Parameters.Add("@PERCENTRAT", OleDbType.Double, 7, 0)
+                cmdINSERT.Parameters.Add("@PERCENTRAT", OleDbType.Double, 7, 0).Value = 100
             End If
 
             MDBParaAdd(TNAME, cmdINSERT)
@@ -82,7 +82,7 @@ Partial Public Class BackupSQL
                     If aau Then
                         zx = "SELECT * FROM " & tname_SELECT
                     Else
-                        zx = "SELECT * FROM " & tname_SELECT & " WHERE ISNULL(id,'')=''"
+                        zx = "SELECT * FROM " & tname_SELECT & " WHERE ISNULL(id,'')<>''"
                     End If
                 ElseIf tname_SELECT = "OBADEBTBINDING" Then
                     If aav Then
@@ -123,6 +123,9 @@ Partial Public Class BackupSQL
 
                 ck클라우드백업.Checked = False
 
+                cmdINSERT.Dispose()
+                aam.Close()
+                aam.Dispose()
                 Exit Sub
             End Try
 
