@@ -256,6 +256,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
 
         aam = New System.Data.OleDb.OleDbConnection(zt)
         aam.Open()
+        Try
 
         Dim EXSchemaTable As DataTable
 
@@ -270,7 +271,11 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             zx = "Drop Table " & tbl
             zy = zx
             cmd2003 = New System.Data.OleDb.OleDbCommand(zx, aam)
-            cmd2003.ExecuteNonQuery()
+            Try
+                cmd2003.ExecuteNonQuery()
+            Finally
+                cmd2003.Dispose()
+            End Try
         Next
 
         Dim ta As String
@@ -285,9 +290,15 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             zx = STRT(zx, "테이블생성>>테이블3" & tb, "테이블생성>>테이블3" & ta)
             zy = zx
             cmd2003 = New System.Data.OleDb.OleDbCommand(zx, aam)
-            cmd2003.ExecuteNonQuery()
+            Try
+                cmd2003.ExecuteNonQuery()
+            Finally
+                cmd2003.Dispose()
+            End Try
         Next
-        aam.Close()
+        Finally
+            aam.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Runs the same drop-then-create sequence on zv using the items in aab, and passes False to
@@ -299,6 +310,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
 
 
         cn.Open()
+        Try
 
         Dim EXSchemaTable As DataTable
 
@@ -327,7 +339,10 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             cm = New System.Data.OleDb.OleDbCommand(zx, cn)
             cm.ExecuteNonQuery()
         Next
-        cn.Close()
+        Finally
+            cn.Close()
+            cn.Dispose()
+        End Try
     End Sub
 
 End Class
