@@ -137,6 +137,7 @@ Partial Public Class BackupSQL
             F사전처리쿼리적용()
         Catch ex As Exception
             MessageBox.Show("사전처리쿼리적용" + ex.Message)
+            F버튼비활성화(True)
             Exit Sub
         End Try
         ' The copy runs on its own thread so the form and the timer keep updating while rows are
@@ -156,11 +157,7 @@ Partial Public Class BackupSQL
 
         CO = ""
 
-        lb테이블.Text = ""
-        lb퍼센트.Text = ""
-        pBar.Maximum = aab.Count
-        pBar.Value = 0
-        pbarSUB.Value = 0
+        Me.Invoke(New MethodInvoker(AddressOf F진행초기화))
 
         Dim i, ii As Integer
         Dim j As Integer
@@ -176,7 +173,7 @@ Partial Public Class BackupSQL
         Dim 순서리스트 As New System.Collections.ArrayList   'bigint 순서변환용
 
         For ii = 0 To aab.Count - 1
-            lb테이블.Text = aab(ii)(0)
+            Me.Invoke(New System.Action(Of String)(AddressOf F테이블표시), CStr(aab(ii)(0)))
 
             TB = aab(ii)(0)
             DBF = aab(ii)(1)
@@ -192,7 +189,7 @@ Partial Public Class BackupSQL
                 End
             End Try
 
-            pbarSUB.Maximum = dt.Rows.Count
+            Me.Invoke(New System.Action(Of Integer)(AddressOf F하위최대설정), dt.Rows.Count)
             F_Exist = False
 
             ' S2 is the definition text for DBF. If it contains the TB_NAME marker, the server
@@ -202,6 +199,8 @@ Partial Public Class BackupSQL
                 cmd = cn.CreateCommand()
                 cmd.CommandType = CommandType.Text
                 cmd.CommandText = "DROP TABLE " + TB
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = util.STRT(DBCreate.DBCreate1(DBF, True), DBF.ToLower, TB)
                 cmd.ExecuteNonQuery()
                 F_Exist = True
             End If
@@ -279,14 +278,13 @@ Partial Public Class BackupSQL
 
             End If
 
-            pBar.Value = ii + 1
+            Me.Invoke(New System.Action(Of Integer)(AddressOf F전체값설정), ii + 1)
         Next
         cn.Close()
         config.is메인폼타이머 = True
 
         ' One last tick shows the final percentage before the timer stops.
-        Call tmBar_Tick(New Object(), New EventArgs())
-        tmBar.Enabled = False
+        Me.Invoke(New MethodInvoker(AddressOf F진행마감))
         Dim cnn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         cnn.Open()
         MainUt.F작업로그기록(cnn, 43, "", False, "", 0, "백업데이타 복구")
@@ -313,6 +311,36 @@ Partial Public Class BackupSQL
             Call MainUt.F정상종료플래그(True)
             aan = True
         End If
+        Me.Invoke(New MethodInvoker(AddressOf F복구종료))
+
+    End Sub
+
+    Private Sub F진행초기화()
+        lb테이블.Text = ""
+        lb퍼센트.Text = ""
+        pBar.Maximum = aab.Count
+        pBar.Value = 0
+        pbarSUB.Value = 0
+    End Sub
+
+    Private Sub F테이블표시(ByVal 테이블 As String)
+        lb테이블.Text = 테이블
+    End Sub
+
+    Private Sub F하위최대설정(ByVal 최대 As Integer)
+        pbarSUB.Maximum = 최대
+    End Sub
+
+    Private Sub F전체값설정(ByVal 값 As Integer)
+        pBar.Value = 값
+    End Sub
+
+    Private Sub F진행마감()
+        Call tmBar_Tick(New Object(), New EventArgs())
+        tmBar.Enabled = False
+    End Sub
+
+    Private Sub F복구종료()
         Me.Close()
 
         pBar.Value = 0
@@ -320,7 +348,6 @@ Partial Public Class BackupSQL
         lb테이블.Text = ""
         lb퍼센트.Text = ""
         F버튼비활성화(True)
-
     End Sub
 
     ''' <summary>
