@@ -96,6 +96,7 @@ Partial Public Class BackupSQL
                 ' Both the download and the delete below pass the backup name through the same
                 ' util.STRT call, so they address the same server-side file.
                 Dim 임대서버 As New k_FTP(util.STRT(config.XDBSOURCE, "\", ""), "", "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER", 1630)
+                Try
 
                 임대서버.ChangeDirectory("TMP")
                 ' The server copy is deleted only after DownloadFile returns. If the download
@@ -112,8 +113,10 @@ Partial Public Class BackupSQL
                 '서버에서 파일 삭제
                 임대서버.DeleteFile(util.STRT(저장상대위치, "\", ""))
 
-                'FTP 끊기
-                임대서버.CloseConnection()
+                Finally
+                    'FTP 끊기
+                    임대서버.CloseConnection()
+                End Try
 
                 '대기화면 정리
                 frm대기화면.Text = "백업완료"
@@ -147,7 +150,7 @@ Partial Public Class BackupSQL
                 저장절대위치 = 저장폴더 & config.XDBDATABAS & ".BAK"
                 저장상대위치 = "C:\" & config.XDBDATABAS & ".BAK"
 
-                쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장상대위치 & "' WITH NOFORMAT, NOINIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandTimeout = 0 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
+                쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장상대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandTimeout = 0 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
 
 
                 ' The condition holds when the source number is 0, or it is 192 and util.drAT
@@ -164,11 +167,11 @@ Partial Public Class BackupSQL
                         File.Copy(저장상대위치, 저장절대위치, True)
                     Catch ex As Exception
                         zy = "다른 이름으로 백업"
-                        쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, NOINIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
+                        쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
                     End Try
 
                 Else
-                    쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, NOINIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
+                    쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
                 End If
 
                 '대기화면 정리
