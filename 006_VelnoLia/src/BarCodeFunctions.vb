@@ -183,18 +183,19 @@ Module BarCodeFunctions
         ' sngY is passed as the bar height, not as a bottom coordinate. For example, with sngY1 =
         ' 0, sngY2 = 100 and a font height of 15, the bars are 77.5 high, leaving 1.5 font heights
         ' for the text.
-        sngY = sngY2 - (1.5 * FontForText.Height)
+        sngY = sngY2 - sngY1 - (1.5 * FontForText.Height)
 
         ' The whole target rectangle is filled with BackColor first, so white modules need no
         ' drawing and older bars are erased.
-        objPicBox.CreateGraphics.FillRectangle(New System.Drawing.SolidBrush(objPicBox.BackColor), sngX1, sngY1, sngX2 - sngX1, sngY2 - sngY1)
+        Using objGraphics As Graphics = objPicBox.CreateGraphics(), objBackBrush As New System.Drawing.SolidBrush(objPicBox.BackColor), objForeBrush As New System.Drawing.SolidBrush(objPicBox.ForeColor)
+        objGraphics.FillRectangle(objBackBrush, sngX1, sngY1, sngX2 - sngX1, sngY2 - sngY1)
 
         ' linewidth is a Single, so the pattern fills the width exactly even when it does not
         ' divide evenly; for example, 190 pixels over 95 modules gives 2.0 each.
         linewidth = (sngX2 - sngX1) / strpattern.Length
         For i As Single = 1 To util.LEN(strpattern)
             If Mid(strpattern, i, 1) = "B" Then
-                objPicBox.CreateGraphics.FillRectangle(New System.Drawing.SolidBrush(objPicBox.ForeColor), sngX, sngY1, linewidth, sngY)
+                objGraphics.FillRectangle(objForeBrush, sngX, sngY1, linewidth, sngY)
             End If
             ' x is recomputed from the origin on every step instead of being added to, so rounding
             ' does not build up across the modules.
@@ -206,7 +207,8 @@ Module BarCodeFunctions
 
         ' With Center alignment and a point origin, the x value is the centre of the text. The
         ' text's top sits one font height above the bottom edge.
-        objPicBox.CreateGraphics.DrawString(strEANCode, FontForText, New System.Drawing.SolidBrush(objPicBox.ForeColor), (sngX2 - sngX1) / 2, sngY2 - FontForText.Height, objStringFormat)
+        objGraphics.DrawString(strEANCode, FontForText, objForeBrush, sngX1 + (sngX2 - sngX1) / 2, sngY2 - FontForText.Height, objStringFormat)
+        End Using
     End Sub
 
     ''' <summary>
@@ -217,8 +219,9 @@ Module BarCodeFunctions
     ''' </summary>
     Public Sub Print128(ByVal str128Code As String, ByVal e As Graphics, ByVal X1 As Int32, ByVal Y1 As Int32, ByVal Xw As Int32, ByVal Yh As Int32, Optional ByVal is코드인쇄 As Boolean = False, Optional ByVal FontForText As System.Drawing.Font = Nothing, Optional ByVal cbBarcodeAlign As String = "left", Optional ByVal cbEncodeType As String = "Code 128", Optional ByVal cbLabelLocation As String = "BOTTOMLEFT")
         Dim iContent As Int32
-        ' The setting is checked before the empty-text test, so on this path the trimmed text goes
-        ' to Encode even when it is empty.
+        ' The empty-text test runs before the setting is checked, so neither path passes empty
+        ' text to Encode.
+        If str128Code.Trim = "" Then Exit Sub
         If cfg숫자("샘플_오존수", "ChartBarUnitSize", "") = 1 Then
             Dim bc1 As BarcodeLib.Barcode = New BarcodeLib.Barcode
 
@@ -234,8 +237,6 @@ Module BarCodeFunctions
             Return
         End If
 
-        If str128Code.Trim = "" Then Exit Sub
-
         ' DrawImage with this RectangleF stretches the library image to exactly Xw by Yh, whatever
         ' size it was rendered at.
         Dim rf As New RectangleF(X1, Y1, Xw, Yh)
@@ -248,7 +249,7 @@ Module BarCodeFunctions
         Dim align As AlignmentPositions = AlignmentPositions.CENTER
         Select Case cbBarcodeAlign
             Case "CENTER"
-                align = AlignmentPositions.LEFT
+                align = AlignmentPositions.CENTER
             Case "RIGHT"
                 align = AlignmentPositions.RIGHT
             ' Any other value, including the parameter's default "left", ends up as CENTER.
@@ -352,7 +353,9 @@ Module BarCodeFunctions
 
                 ' Encode returns the rendered image with the label settings above already applied,
                 ' so those properties must be set before this call.
-                e.DrawImage(b.Encode(encod1, str128Code.Trim), rf)
+                Using imgBarCode As Image = b.Encode(encod1, str128Code.Trim)
+                    e.DrawImage(imgBarCode, rf)
+                End Using
             End If
 
         Catch exBarCode As Exception
@@ -404,7 +407,7 @@ Module BarCodeFunctions
         If lineWidth = 0 Then lineWidth = 1
         For i As Int32 = 1 To strpattern.Length '문자열 1~끝까지 반복
             If Mid(strpattern, i, 1) = "B" Then
-                e.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.Black), w2, Y1, lineWidth, w5)
+                e.FillRectangle(System.Drawing.Brushes.Black, w2, Y1, lineWidth, w5)
             End If
             ' Each module's x is taken from X1 plus i times the width, so white modules advance
             ' the position without drawing.
@@ -526,7 +529,7 @@ Module BarCodeFunctions
         code39Patterns.Add("0", "wwbwbWBwb") : code39Patterns.Add("1", "BwwWbwbwb") : code39Patterns.Add("2", "wwbWbwbwb") : code39Patterns.Add("3", "BwbWbwbww") : code39Patterns.Add("4", "wwBwbwbWb") : code39Patterns.Add("5", "BwBwbwbww") : code39Patterns.Add("6", "wwbWbwbwB") : code39Patterns.Add("7", "wwBwbwbWb") : code39Patterns.Add("8", "BWbwbwbww") : code39Patterns.Add("9", "wwBWbwbwb") : code39Patterns.Add("A", "BwwwbWbwb")
         code39Patterns.Add("B", "wwBwbWbwb") : code39Patterns.Add("C", "BwBwbWbww") : code39Patterns.Add("D", "wwbwBWbwb") : code39Patterns.Add("E", "BwbwBWbww") : code39Patterns.Add("F", "wwBwBWbwW") : code39Patterns.Add("G", "wwbwbWBwb") : code39Patterns.Add("H", "BwwwBWbwb") : code39Patterns.Add("I", "wwBwBWbwb") : code39Patterns.Add("J", "wwbwBWBwb") : code39Patterns.Add("K", "BwwwbwbWb")
         code39Patterns.Add("L", "wwBwbwbWb") : code39Patterns.Add("M", "BwBwbwbww") : code39Patterns.Add("N", "wwbwBwbWb") : code39Patterns.Add("O", "BwbwBwbww") : code39Patterns.Add("P", "wwBwBwbww") : code39Patterns.Add("Q", "wwbwbwBWb") : code39Patterns.Add("R", "BwwwbwBWb") : code39Patterns.Add("S", "wwBwbwBWb") : code39Patterns.Add("T", "wwbwBwBWb") : code39Patterns.Add("U", "BWbwbwbww")
-        code39Patterns.Add("V", "wwbWBwbwb") : code39Patterns.Add("W", "bWbWbwbww") : code39Patterns.Add("X", "wwbwBwbWb") : code39Patterns.Add("Y", "bwbWbwbww") : code39Patterns.Add("Z", "wwbWbwbwB") : code39Patterns.Add("-", "wwbWbwbwB") : code39Patterns.Add(".", "bWbwbwbWw") : code39Patterns.Add("SPC", "wwbwBwbWb") : code39Patterns.Add("*", "wwbwBWbwb") : code39Patterns.Add("$", "wwwbWbWbw")
+        code39Patterns.Add("V", "wwbWBwbwb") : code39Patterns.Add("W", "bWbWbwbww") : code39Patterns.Add("X", "wwbwBwbWb") : code39Patterns.Add("Y", "bwbWbwbww") : code39Patterns.Add("Z", "wwbWbwbwB") : code39Patterns.Add("-", "wwbWbwbwB") : code39Patterns.Add(".", "bWbwbwbWw") : code39Patterns.Add(" ", "wwbwBwbWb") : code39Patterns.Add("*", "wwbwBWbwb") : code39Patterns.Add("$", "wwwbWbWbw")
         code39Patterns.Add("/", "wbWbWbwww") : code39Patterns.Add("+", "wWbWbWwww") : code39Patterns.Add("%", "bwbWbwwW")
 
         Dim strFormat, strText As String
