@@ -191,7 +191,14 @@ Partial Public Class BelteVex6
         If Me.xSAVEp7 = "" Then
             Me.xSAVEp7 = Me.xSAVEpi
         End If
-        iSUN = CInt(Val(SUBS(Me.xSAVEp7, 1, 1)))
+        Select Case SUBS(Me.xSAVEp7, 1, 1)
+            Case "M"
+                iSUN = 1
+            Case "D"
+                iSUN = 2
+            Case Else
+                iSUN = CInt(Val(SUBS(Me.xSAVEp7, 1, 1)))
+        End Select
         ' Val returns 0 for a non-numeric character, which selects yearly; any value above 2
         ' falls to monthly.
         Select Case iSUN
@@ -242,7 +249,7 @@ Partial Public Class BelteVex6
         '--
         ck수량소수생략.Checked = BooIF(SUBS(Me.xSAVEp7, 11, 1) = "S", True, False)
         '--
-        ck관리코드출력.Checked = BooIF(SUBS(Me.xSAVEp7, 12, 1) <> "A", True, False)
+        ck관리코드출력.Checked = BooIF(SUBS(Me.xSAVEp7, 12, 1) = "A", True, False)
         '---
         ck지점순위.Checked = BooIF(SUBS(Me.xSAVEp7, 13, 1) = "Y", True, False)
 
