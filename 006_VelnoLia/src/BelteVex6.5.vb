@@ -161,6 +161,7 @@ Partial Public Class BelteVex6
 
             cnnF = New System.Data.OleDb.OleDbConnection(ConnStr)
             cnnF.Open()
+            Try
             LsJOIN = "SELECT SW02,Middle(거래처명,1,2) as 거래처명 FROM SW02 where SW02>=" & xSW02start & " and SW02<=" & xSW02end
 
             adapter1 = New System.Data.OleDb.OleDbDataAdapter(LsJOIN, cnnF)
@@ -175,6 +176,10 @@ Partial Public Class BelteVex6
             datas2 = New DataTable
 
             adapter1.Fill(datas2)
+            Catch
+                cnnF.Close()
+                Throw
+            End Try
 
             dataSW1 = New DataTable
 
