@@ -143,6 +143,7 @@ Partial Public Class BelteVex6
 				pr.fpS.Cells(vrow, pr.pos("NAME", True)).Text = NullToStr(.Item("NAME"))
 				pr.fpS.Cells(vrow, pr.pos("BUN", True)).Text = NullToStr(.Item("BUN"))
 				pr.fpS.Cells(vrow, pr.pos("BUNCODE", True)).Text = .Item("BUNCODE")
+				pr.fpS.Cells(vrow, pr.pos("SAUP", True)).Text = "*"
 			End With
 		Next vrow
 		
@@ -239,9 +240,9 @@ Partial Public Class BelteVex6
 		
 		If rd일별.Checked = True Then
 			' ** 날짜 삭제 **
-			For vcol = 6 To 6 + bgood.Length
-				' In daily mode, headers from field 6 through 6+bgood.Length are cut to their last
-				' two characters. This range also includes the total field.
+			For vcol = 6 To 5 + bgood.Length
+				' In daily mode, headers from field 6 through 5+bgood.Length are cut to their last
+				' two characters. This range leaves out the total field.
 				pr.fpS.ColumnHeader.Cells(0, vcol).Text = drRIGHT(pr.fpS.ColumnHeader.Cells(0, vcol).Text, 2)
 			Next vcol
 		End If
@@ -390,6 +391,7 @@ Partial Public Class BelteVex6
 			tb일별제목.Visible = True
 			gb거래처범위.Visible = True
 			gb품목범위.Visible = True
+			gb선택사항.Visible = True
 			lb에서.Visible = True
 			tb연별제목.Visible = True
 			tb월별제목.Visible = True
