@@ -128,7 +128,7 @@ Partial Public Class BriveLix
                 Dim dr As DataRowView = dt.DefaultView(i_dae)
                 Select Case dr("구분")
                     Case 2, 4, 23
-                        lng양품 += dr("수량") + dr("입고수정")
+                        lng양품 += dr("수량")
                         ' j and i are taken only from the first good row (구분 2, 4 or 23) in that
                         ' sort order, and later good rows only add to lng양품.
                         If j = "" Then
@@ -190,7 +190,7 @@ Partial Public Class BriveLix
                     납기 = " 자 체 "
                     lng자체품합계 += dr("수량")
             End Select
-            sc2.Add(New Object() {NullToStr(dr("관리부서")), 납기, "", TRG(dr("수량") + dr("입고수정"), xxPICGUM, "")})
+            sc2.Add(New Object() {NullToStr(dr("관리부서")), 납기, "", TRG(dr("수량"), xxPICGUM, "")})
             dr = Nothing
         Next
 
