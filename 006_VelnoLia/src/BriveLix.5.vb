@@ -40,11 +40,11 @@ Partial Public Class BriveLix
             ' An empty item list ends the click before a print window opens.
             If dt.Rows.Count = 0 Then Exit Sub
 
-            ' With two or more rows, a blank first column in the second row drops the first row,
+            ' With two or more rows, a blank first column in the second row drops that second row,
             ' so three rows become two.
             If dt.Rows.Count >= 2 Then
                 If NullToStr(dt.Rows(1)(0)) = "" Then
-                    dt.Rows.RemoveAt(0)
+                    dt.Rows.RemoveAt(1)
                 End If
             End If
 
