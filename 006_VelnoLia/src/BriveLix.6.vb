@@ -179,6 +179,7 @@ Partial Public Class BriveLix
 		' The connection stays open through the group loop because DBUtil.GuraeReadFast reads each
 		' branch name over cn.
 		cn.Open()
+		Try
 		
 		addq.fpS.ColumnHeader.Cells.Get(0, 2).Text = adcv & "년 "
 		addq.fpS.ColumnHeader.Cells.Get(0, 5).Text = (adcv - 1) & "년 "
@@ -217,7 +218,7 @@ Partial Public Class BriveLix
 				addq.fpS.Cells.Get(X + 2, 1).Text = "Σ"
 				
 				
-				dt.DefaultView.RowFilter = "지점≠''"
+				dt.DefaultView.RowFilter = "지점<>''"
 				For i = 0 To dt.DefaultView.Count - 1
 					With dt.DefaultView.Item(i)
 						' A null 지점 becomes 0 through NullToNum. Whether addt is found in adcl
@@ -609,7 +610,9 @@ Partial Public Class BriveLix
 		If Not drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True) = 0 Then
 			addq.fpS.Cells.Get(X + 2, 11).Text = TRA((drVAL(addq.fpS.Cells.Get(X + 2, 8).Text, True) / drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True)) * 100, "△", "▲", -1, -1)
 		End If
+		Finally
 		cn.Close()
+		End Try
 		
 		' Only the path that reaches the end sets adcq. The two no-data exits above leave it
 		' unchanged.
