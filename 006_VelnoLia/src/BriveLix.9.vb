@@ -49,6 +49,8 @@ Partial Public Class BriveLix
     ' These lengths are written into the SQL as literal numbers, so each condition compares only
     ' that many leading characters of 담당. With "Kim" the length is 3, and any 담당 starting with
     ' "Kim" matches.
+    If str담당자1 = "" Then str담당자1 = str담당자2
+    If str담당자2 = "" Then str담당자2 = str담당자1
     Dim l1 As Integer = LEN(str담당자1)
     Dim l2 As Integer = LEN(str담당자2)
 
