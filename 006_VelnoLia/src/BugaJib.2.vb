@@ -218,7 +218,7 @@ Partial Public Class BugaJib
         cb조건.SelectedIndex = CInt(drVAL(SUBS(cfgset, 4, 2), True))
 
         ' A value that matches no case leaves the arbitrary range selected from above.
-        Select Case SUBS(cfgset, 6, 2)
+        Select Case SUBS(cfgset, 6, 1)
             Case "0" : rd임의.Checked = True
             Case "1" : rd1_3.Checked = True
             Case "2" : rd4_6.Checked = True
@@ -229,19 +229,19 @@ Partial Public Class BugaJib
             Case "7" : rd1_12.Checked = True
         End Select
 
-        Select Case SUBS(cfgset, 8, 1)
+        Select Case SUBS(cfgset, 7, 1)
             Case "1" : rd사업번호.Checked = True
             Case "2" : rd거래코드.Checked = True
             Case "3" : rd관리코드.Checked = True
         End Select
 
-        Select Case SUBS(cfgset, 9, 1)
+        Select Case SUBS(cfgset, 8, 1)
             Case "0" : rd발행분전체.Checked = True
             Case "1" : rd발행분부가세.Checked = True
             Case "2" : rd발행분면세.Checked = True
         End Select
 
-        rd상호순.Checked = BooIF(SUBS(cfgset, 10, 1) = "1", True, False)
+        rd상호순.Checked = BooIF(SUBS(cfgset, 9, 1) = "1", True, False)
 
         ' The flag is set before the period handler runs with the restored options.
         F초기값모두저장중 = True
