@@ -195,13 +195,12 @@ Partial Public Class BugaJib
                     blo.fpS.Cells(r, blo.pos("total", True)).Text = util.TRG(bkb(i) + bkc(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
 
                     If rd매입.Checked = True And ck전표포함.Checked = True Then
-                        ' The cells read here are the ones just written above. For example, with
-                        ' bkb 1000 and bkc 100, sup_amt ends as 1,100 and total as 1,100 + 1,100 =
-                        ' 2,200.
+                        ' The sup_amt and total cells read here are the ones just written above, so
+                        ' the slip amounts are already in them and are not added again.
                         unit_price = util.drVAL(blo.fpS.Cells(r, blo.pos("price", True)).Text, True) + bkd(i)
                         QTY = util.drVAL(blo.fpS.Cells(r, blo.pos("suryang", True)).Text, True) + bkb(i)
-                        SUP_AMT = util.drVAL(blo.fpS.Cells(r, blo.pos("sup_amt", True)).Text, True) + bkc(i)
-                        TOT_AMT = util.drVAL(blo.fpS.Cells(r, blo.pos("total", True)).Text, True) + bkb(i) + bkc(i)
+                        SUP_AMT = util.drVAL(blo.fpS.Cells(r, blo.pos("sup_amt", True)).Text, True)
+                        TOT_AMT = util.drVAL(blo.fpS.Cells(r, blo.pos("total", True)).Text, True)
 
                         blo.fpS.Cells(r, blo.pos("price", True)).Text = util.TRA(unit_price, "0", "000,000,000,000,000", -1, -1)
                         blo.fpS.Cells(r, blo.pos("suryang", True)).Text = util.TRG(QTY, xxPICGUM, "00,000,000,000,000")
