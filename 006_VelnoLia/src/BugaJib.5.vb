@@ -54,6 +54,7 @@ Partial Public Class BugaJib
 
         Dim dr As DataRow
 
+        Try
         If bu Then
             lb상태.Text = "전자계산서SYNC..."
 
@@ -90,6 +91,10 @@ Partial Public Class BugaJib
             VatUtil.P전자계산서SYNC(a연결, bhu, bhv, bx, False)
 
         End If
+        Catch
+            a연결.Close()
+            Throw
+        End Try
 
         lb상태.Text = "전자계산서과세변환송장테이블변환..."
 
@@ -109,6 +114,7 @@ Partial Public Class BugaJib
         Catch ex As Exception
             MsgBox(ex.Message)
             Me.Close()
+            Exit Sub
         Finally
             a연결.Close()
         End Try
