@@ -231,6 +231,7 @@ Partial Public Class BugaJib
         Dim outFile As New System.IO.FileStream(SaveFile.FileName, _
               System.IO.FileMode.Create)
         Dim outSW As New System.IO.StreamWriter(outFile)
+        Try
 
 
         '---헤드
@@ -264,8 +265,10 @@ Partial Public Class BugaJib
         End If
 
         file_건별(outSW)
-        ' Closing the StreamWriter flushes it and also closes outFile.
-        outSW.Close()
+        Finally
+            ' Closing the StreamWriter flushes it and also closes outFile.
+            outSW.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -307,13 +310,12 @@ Partial Public Class BugaJib
         For i As Integer = 0 To B_SAUP.Count - 1
             ' cc is 14 minus the length of PSTR of the amount, written as 2 digits; if PSTR
             ' returns 9 characters, cc is 5. Each line carries sequence i+1 as 4 digits (0001
-            ' first), the key padded to 10, and the pass's sum_count, which is the same on every
-            ' line.
+            ' first), the key padded to 10, and that partner's slip count from B_GCOUNT.
             cc = 14 - PSTR(B_CASH(i)).Length
             sp = StrIF(WORK = "매입", "21", "22") & SUBS(svCOMPNO, 1, 3) & SUBS(svCOMPNO, 5, 2) & SUBS(svCOMPNO, 8, 5) & _
                     STRZERO(i + 1, 4) & ASPACE(STRT(B_SAUP(i), "", ""), 10) & prtASPACE(B_SAUPNAME(i), 30, "") & _
                     prtASPACE(B_GWANNAME(i), 17, "") & prtASPACE(B_GWANCODE(i), 20, "") & _
-                    SPACE(5) & STRZERO(sum_count, 7) & STRZERO(cc, 2) & STRZERO(B_CASH(i), 14) & STRZERO(B_CHIT(i), 13) & _
+                    SPACE(5) & STRZERO(B_GCOUNT(i), 7) & STRZERO(cc, 2) & STRZERO(B_CASH(i), 14) & STRZERO(B_CHIT(i), 13) & _
                     SUBS(iv_svcomp, 1, 2) & StrIF(WORK = "매입", "매입", "매출") & SUBS(iv_svcomp, 3, 3) & SPACE(28)
             OSW.WriteLine(sp)
         Next
