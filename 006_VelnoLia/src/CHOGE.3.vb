@@ -158,7 +158,7 @@ Partial Public Class CHOGE
             Dim Cdd As OleDb.OleDbCommandBuilder
             Dim MYTABLE As New DataTable
             MYTABLE = New DataTable
-            Adp1 = New OleDb.OleDbDataAdapter("SELECT * From [" & MYCON & "전표Y]", cn)
+            Adp1 = New OleDb.OleDbDataAdapter("SELECT * From [" & YEAR4(MYCON) & "전표Y]", cn)
             Cdd = New OleDb.OleDbCommandBuilder(Adp1)
             Adp1.Fill(MYTABLE)
             Dim DataView1 As DataView
@@ -229,7 +229,7 @@ Partial Public Class CHOGE
                     F자금출납부()
                 Else
                     o.c환경폭디폴트 = ""
-                    o.c환경폰트디폴트 = "10,돋음"
+                    o.c환경폰트디폴트 = "10,돋움"
                     ' Ledger and general-account reports share the same columns and title routine
                     ' and differ only in Title.
                     If rd원장.Checked = True Then
