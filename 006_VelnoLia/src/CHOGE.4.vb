@@ -23,8 +23,8 @@ Partial Public Class CHOGE
         MYCNN.Open()
         ' If either check fails, the method ends before any sheet rows are touched, so the print
         ' form is never shown.
-        If Not MainUt.MISUCHECK("DDEP") Then Exit Sub
-        If Not MainUt.WOLGEMAGAM(MYCNN, "CHOGE", True) Then Exit Sub
+        If Not MainUt.MISUCHECK("DDEP") Then MYCNN.Close() : Exit Sub
+        If Not MainUt.WOLGEMAGAM(MYCNN, "CHOGE", True) Then MYCNN.Close() : Exit Sub
         a.SubTitle = New String() {util.YEAR4(MDAY1) & "  -   " & util.YEAR4(MDAY2)}
         ' One command object carries every query in turn, and each new CommandText replaces the
         ' one before.
@@ -308,13 +308,13 @@ Partial Public Class CHOGE
                 End If
             End If
             ' Only the first matching branch runs, so branch order decides how an entry counts.
-            ' Grouped code 1 adds sum2 to the balance and the income total, writing sum2 to 이월액
-            ' and the balance to 수입액.
+            ' Grouped code 1 adds sum2 to the balance and the income total, writing sum2 to 수입액
+            ' and the balance to 이월액.
             If Me.ck건별합산.Checked And excode2 = 1 Then
                 rrrr = rrrr + sum2
                 rrrrr = rrrrr + sum2
-                a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(sum2, config.xxPICGUM)
-                a.fpS.Cells(rrr, a.pos("수입액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                a.fpS.Cells(rrr, a.pos("수입액")).Text = util.TRG(sum2, config.xxPICGUM)
+                a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(rrrr, config.xxPICGUM)
             ElseIf Me.ck건별합산.Checked And excode2 = 2 Then
                 rrrr = rrrr + sum2 * -1
                 rrrrrr = rrrrrr + sum2
