@@ -105,13 +105,18 @@ Partial Public Class CHOGE
         정렬 = SUCHO_CHOGE_TSG(conn)
 
         '고유수입금액구하기
-        QRY = "SELECT 수입부서코드, 건번호 FROM 수입원장 WHERE 결의일자>=#" & drLEFT(MDAY1, 2)
+        QRY = "SELECT 수입부서코드, 건번호 FROM 수입원장 WHERE 결의일자>=#" & drLEFT(MDAY1, 2) & "月01日#"
 
         DCMD = New OleDbDataAdapter(QRY, conn)
         DT_CUSTA = New DataTable
-        ' Unlike the Fill above, this Fill has no Try, so an error here propagates to the
-        ' caller with the connection still open.
-        DCMD.Fill(DT_CUSTA)
+        ' Unlike the Fill above, an error here closes the connection and propagates to the
+        ' caller.
+        Try
+            DCMD.Fill(DT_CUSTA)
+        Catch ex As Exception
+            conn.Close()
+            Throw
+        End Try
         DV_CUSTA = New DataView(DT_CUSTA)
         DV_CUSTA.RowStateFilter = DataViewRowState.CurrentRows
         ' Sorted by 건번호 for CUSTJAN_DATE_DV.
@@ -156,9 +161,14 @@ Partial Public Class CHOGE
             QRY = "SELECT 내자전표.*, 결의.결의건별사업자번호, 결의.결의건별거래처명 FROM 내자전표 LEFT JOIN (" & QRY
             조건절 = "(내자전표.건번호 IN (" & 거결의일자 & ") OR 내자전표.수입부서코드 IN (" & 거결의일자 & "))"
             ' Both 건번호 and 수입부서코드 are matched against the same comma list.
-            QRY = QRY & " WHERE " & 조건절 & " AND 내자전표.결의일자<=#" & MDAY1 & "# AND 내자전표.결의일자>=#" & MDAY2 & "#"
+            QRY = QRY & " WHERE " & 조건절 & " AND 내자전표.결의일자>=#" & MDAY1 & "# AND 내자전표.결의일자<=#" & MDAY2 & "#"
             DCMD = New OleDbDataAdapter(QRY, conn)
-            DCMD.Fill(dt_내자전표)
+            Try
+                DCMD.Fill(dt_내자전표)
+            Catch ex As Exception
+                conn.Close()
+                Throw
+            End Try
         Next
         ' The connection is closed before any drawing, so the loops below work only on the
         ' filled tables.
