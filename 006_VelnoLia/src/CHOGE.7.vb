@@ -97,13 +97,13 @@ Partial Public Class CHOGE
             If rd원장.Checked Then o.fpS.Cells(CInt(콘테이터), o.pos("의료행위_요양", True)).Text = YEAR4(date1) : o.fpS.Cells(CInt(콘테이터), o.pos("의료행위_요양", True)).Text = publicstr & Space(10) & buff3 : o.fpS.Cells(CInt(콘테이터), o.pos("수가코드", True)).Text = util.TRIM(code_buff) : o.fpS.Cells(CInt(콘테이터), o.pos("수가구분", True)).Text = KSTR2OLD(code_ked)
         End If
         ' A code_nal other than 1 or 2 adds nothing to any total. The cumulative column prints the
-        ' line field, which this method does not change.
+        ' accumulated covered or uncovered total.
         If code_nal = 1 Then
             num_btot_Renamed = num_btot_Renamed + num_d : num_bco1 = num_bco1 + num_d : num_bco3 = num_bco3 + num_d
-            If rd원장.Checked Then o.fpS.Cells(CInt(콘테이터), o.pos("급여", True)).Text = TRG(num_d, xxPICGUM, False) : o.fpS.Cells(CInt(콘테이터), o.pos("계급여", True)).Text = TRG(line, xxPICGUM, False)
+            If rd원장.Checked Then o.fpS.Cells(CInt(콘테이터), o.pos("급여", True)).Text = TRG(num_d, xxPICGUM, False) : o.fpS.Cells(CInt(콘테이터), o.pos("계급여", True)).Text = TRG(num_btot_Renamed, xxPICGUM, False)
         ElseIf code_nal = 2 Then
             num_bsty_Renamed = num_bsty_Renamed + num_d : num_bco2 = num_bco2 + num_d : num_bco4 = num_bco4 + num_d
-            If rd원장.Checked Then o.fpS.Cells(CInt(콘테이터), o.pos("일반", True)).Text = TRG(num_d, xxPICGUM, False) : o.fpS.Cells(CInt(콘테이터), o.pos("계일반", True)).Text = TRG(line, xxPICGUM, False)
+            If rd원장.Checked Then o.fpS.Cells(CInt(콘테이터), o.pos("일반", True)).Text = TRG(num_d, xxPICGUM, False) : o.fpS.Cells(CInt(콘테이터), o.pos("계일반", True)).Text = TRG(num_bsty_Renamed, xxPICGUM, False)
         End If
 		
 	End Sub
