@@ -176,7 +176,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
             myFps.DefaultStyle.CellType = TxtCell
             myFps.Cells(0, 0).Text = cbg
             If ck기간표시.Checked = True Then
-                myFps.Cells(2, 0).Text = " (" & YEAR4(byq) & " - " & YEAR4(byr)
+                myFps.Cells(2, 0).Text = " (" & YEAR4(byq) & " - " & YEAR4(byr) & ")"
             Else
                 myFps.Cells(2, 0).Text = ""
             End If
@@ -249,10 +249,11 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         byv = 0 : byw = 0 : byx = 0 : byy = 0 : byz = 0
 
         ' Emptying bzk makes StrASCAN match only lines merged in this run.
-        ReDim bzk(-1), bzg(-1), bzh(-1), bzi(-1), bzj(-1), bzn(-1)
+        ReDim bzk(-1), bzg(-1), bzh(-1), bzi(-1), bzj(-1), bzn(-1), bzl(-1), bzm(-1)
 
         ' The connection stays open through the row loop, which calls F대분류명 with it, and through
         ' the balance reads, and closes at the end or when a fill fails.
+        If byj.State = System.Data.ConnectionState.Open Then byj.Close()
         byj.Open() : ParentsConfig(byj)
         Select Case bzu
             Case 5
@@ -276,7 +277,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         ' bym. OleDb binds ? parameters by position, so the five AddWithValue calls must keep the
         ' placeholder order.
         For i = bys To byt
-            tmpSQL = "SELECT APTHEAD.거래일자 AS 거래일자 ,상품명 AS 내품명,비고 AS 내비고 , APTHEAD.루틴구분 AS 루틴구분 ,수량 AS 내수량 ,단가 AS 내단가, 판매단가 AS 판매단가, 판매거래처코드 AS 판매거래처코드,거래처코드 AS 매입거래처코드,상품코드 AS 상품코드, 규격 AS 규격, 거래순번 AS 거래순번 ,금액 AS 내금액, 부가세 AS 부가세 FROM APTLIST" & cYY(i) &
+            tmpSQL = "SELECT APTHEAD.거래일자 AS 거래일자 ,APTHEAD.일련번호 AS 일련번호 ,상품명 AS 내품명,비고 AS 내비고 , APTHEAD.루틴구분 AS 루틴구분 ,수량 AS 내수량 ,단가 AS 내단가, 판매단가 AS 판매단가, 판매거래처코드 AS 판매거래처코드,거래처코드 AS 매입거래처코드,상품코드 AS 상품코드, 규격 AS 규격, 거래순번 AS 거래순번 ,금액 AS 내금액, 부가세 AS 부가세 FROM APTLIST" & cYY(i) &
                 " AS APTLIST,APTHEAD WHERE APTHEAD.일련번호 = APTLIST.일련번호 AND (APTHEAD.루틴구분 = 1 OR APTHEAD.루틴구분 = 3  OR APTHEAD.루틴구분 = 5 OR APTHEAD.루틴구분 = 11 OR APTHEAD.루틴구분 = 12 OR APTHEAD.루틴구분 = 28 OR APTHEAD.루틴구분 = 22) AND APTHEAD.업무구분 <> ?" &
                 " AND (판매거래처코드 = ?" &
                 " OR 거래처코드 = ?" &
@@ -352,7 +353,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
             can = byo(j)("부가세")
             cap = byo(j)("규격")
             caf = byo(j)("거래순번")
-            cad = CType(NullToNum(byo(j)("비고")), Integer)
+            cad = CType(NullToNum(byo(j)("내비고")), Integer)
 
             ' Routines 1, 3 and 22 are the sales lines: byv sums amounts, byy sums unit prices and
             ' byw sums VAT.
@@ -436,6 +437,8 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                             Case "비고"
                                 .Cells(L, M).Text = NullToStr(byo(j)("내비고"))
                             Case "순번"
+                                출력순번 = 출력순번 + 1
+                                .Cells(L, M).Text = drSTR(출력순번, 4)
                             Case "규격", "규격명"
                                 .Cells(L, M).Text = cap
                             Case "단가"
@@ -453,7 +456,9 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                             Case "규격"
                                 .Cells(L, M).Text = NullToStr(byo(j)("규격"))
                             Case "규격2"
-                                .Cells(L, M).Text = NullToStr(byo(j)("규격2"))
+                                str출력값조정 = Split(cap, "/", , vbBinaryCompare)
+                                ReDim Preserve str출력값조정(2)
+                                .Cells(L, M).Text = str출력값조정(1)
                             Case "사이즈"
                                 .Cells(L, M).Text = NullToStr(byo(j)("규격1"))
                             Case "속성"
