@@ -149,7 +149,7 @@ Partial Public Class CHUNGU
         ' Each year's table is filled into the same dt청구, so rows from every year in the range
         ' accumulate in one DataTable.
         For idb년 As Integer = nDb년년 To nDb년
-            sSQL = "SELECT * FROM taxsheet_" & util.cYY(idb년) & " WHERE MID(출고일자,1,4)='" & D조건 & "' AND (고객ID=? OR 공급자ID=?) AND (출고일자>=? AND 출고일자<=?)"
+            sSQL = "SELECT * FROM taxsheet_" & util.cYY(idb년) & " WHERE MID(출고일자,1,4)<>'" & D조건 & "' AND (고객ID=? OR 공급자ID=?) AND (출고일자>=? AND 출고일자<=?)"
             mAdapter = New OleDb.OleDbDataAdapter(sSQL, mConn)
             ' OleDb binds the ? placeholders by position, so these four parameters must stay in
             ' the order customer, supplier, start date, end date.
@@ -222,7 +222,7 @@ Partial Public Class CHUNGU
 
         ' Assigning RowFilter replaces whatever filter was set before, so the totals, grouping and
         ' printing below use only this condition.
-        dv청구.RowFilter = "거래유형<>0"
+        dv청구.RowFilter = "거래유형<>0 AND 출고일자<='" & s종료일자 & "'"
 
         For i002 As Integer = 0 To dv청구.Count - 1
             p코드 = dv청구.Item(i002).Item("품목ID") : p수량 = dv청구.Item(i002).Item("수량") : p소비자가 = dv청구.Item(i002).Item("소비자가")
@@ -358,7 +358,7 @@ Partial Public Class CHUNGU
                         Case "DATE"
                             .Cells(R, D列).Text = util.STRT(s출고일자, "년", "월")
                         Case "전표번호"
-                            .Cells(R, D列).Text = p코드
+                            .Cells(R, D列).Text = n전표번호
                         Case "대분류"
                             .Cells(R, D列).Text = F대분류명(mConn, dv청구.Item(i002).Item("대분류ID"), 0)
                         Case "품명"
@@ -416,7 +416,7 @@ Partial Public Class CHUNGU
                         Case "입고세액"
                             .Cells(R, D列).Text = TRA(NullToNum(dv청구.Item(i002).Item("부가세액")), xxPICPR, "", -1, -1)
                         Case "입고잔액", "출고잔액"
-                            Dim s규격 As String = NullToStr(dv청구.Item(i002).Item("부가세액"))
+                            Dim s규격 As String = NullToStr(dv청구.Item(i002).Item("규격"))
                             Dim s품명 As String = p품명
                             If V = "입고잔액" Then
                                 .Cells(R, D列).Text = F자유규격(s규격, s품명)(0)
@@ -574,7 +574,7 @@ Partial Public Class CHUNGU
                 ' With this option checked, supplier text returned by sv공급자대체 is appended after
                 ' the balance amount.
                 If Me.ck계좌번호표시.Checked Then
-                    .Cells(R, 0).Text = prtASPACE("총미수금액:" & util.YEAR4(s종료일자) & "", 34, "") & TRG(m미수잔액, xxPICGUM, "") & "" & VatUtil.sv공급자대체("소재지주소", "", "", False, 0)
+                    .Cells(R, 0).Text = prtASPACE("총미수금액:" & util.YEAR4(s종료일자) & "", 34, "") & TRG(m미수잔액, xxPICGUM, "") & "" & VatUtil.sv공급자대체("계좌번호", "", "", False, 0)
                 Else
                     .Cells(R, 0).Text = prtASPACE("총미수금액:" & util.YEAR4(s종료일자) & "", 34, "") & TRG(m미수잔액, xxPICGUM, "")
                 End If
