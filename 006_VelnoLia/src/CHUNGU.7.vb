@@ -74,7 +74,7 @@ Partial Public Class CHUNGU
         If ccj() = False Then Cursor = Cursors.Arrow : Exit Sub
 
         Dim fp0 As New FarPoint.Win.Spread.SheetView
-        cbe = New frmPRINT : al독립폼.Add(New Object() {cbe, ""})
+        cbe = New frmPRINT
         cbe.fp.OpenExcel(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214406))
 
 
@@ -88,7 +88,7 @@ Partial Public Class CHUNGU
         spIN.RowCount = 46 : spIN.ColumnCount = 8
         ' Sheet column 0 is a margin and data fills columns 1 to 7, so spFIELD must have exactly
         ' seven entries (upper bound 6).
-        If spIN.ColumnCount - 1 <> cbf.spFIELD.GetUpperBound(0) + 1 Then Cursor = Cursors.Arrow : MsgBox("지금 FORM에서는 " + (cbf.spFIELD.GetUpperBound(0) + 1).ToString + "개의 필드 받아 인쇄하기가 됩니다.", MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214518)) : Exit Sub
+        If spIN.ColumnCount - 1 <> cbf.spFIELD.GetUpperBound(0) + 1 Then Cursor = Cursors.Arrow : MsgBox("지금 FORM에서는 " + (cbf.spFIELD.GetUpperBound(0) + 1).ToString + "개의 필드 받아 인쇄하기가 됩니다.", MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214518)) : cbe.Dispose() : Exit Sub
 
         Dim PicCell As New FarPoint.Win.Spread.CellType.ImageCellType
         ' The image spans rows 4 to 9 and columns 4 to 7.
@@ -226,6 +226,7 @@ Partial Public Class CHUNGU
         ' When the config value is 0 the preview opens as a child of n메인폼; otherwise it is a
         ' separate top-level window.
         Cursor = Cursors.Arrow : If cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214686), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214702), "") = 0 Then cbe.MdiParent = n메인폼
+        al독립폼.Add(New Object() {cbe, ""})
         cbe.Show()
     End Sub
 End Class
