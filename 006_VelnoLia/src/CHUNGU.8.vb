@@ -126,6 +126,8 @@ Partial Public Class CHUNGU
 			End Try
 		Next iYYYY
 		
+		Try
+		
 		' The view is filtered three times below; each RowFilter replaces the previous one while
 		' the sort stays fixed.
 		byo = New DataView(bym)
@@ -432,5 +434,8 @@ Partial Public Class CHUNGU
 		byj.Close()
 		
 		Return True
+		Finally
+			byj.Close()
+		End Try
 	End Function
 End Class
