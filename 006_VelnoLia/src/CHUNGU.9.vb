@@ -100,8 +100,8 @@ Partial Public Class CHUNGU
 
     Private Sub ccr(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금년.Click
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0)), 2) & "/01/01")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0)), 2) & "/12/31")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0)), 4) & "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0)), 4) & "-12-31")
         Catch ex As Exception
         End Try
 
@@ -112,17 +112,17 @@ Partial Public Class CHUNGU
     ''' </summary>
     Private Sub ccs(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전년.Click
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1)), 2) & "/01/01")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value), 2) & "/12/31")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1)), 4) & "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
 
     ''' <summary>
-    ''' Both item-line controls copy the checkbox's Visible property, not its Checked state.
+    ''' Both item-line controls follow the checkbox's Checked state.
     ''' </summary>
     Private Sub cct(ByVal a As Object, ByVal b As System.EventArgs) Handles ck항목9개고정.CheckedChanged
-        lb품목줄수.Visible = ck항목9개고정.Visible
-        tb품목줄수.Visible = ck항목9개고정.Visible
+        lb품목줄수.Visible = ck항목9개고정.Checked
+        tb품목줄수.Visible = ck항목9개고정.Checked
     End Sub
 End Class
