@@ -106,11 +106,11 @@ Partial Public Class CHUNGU
       sh.Cells(7, 1).Text = util.TRG(byv + byw, config.xxPICGUM, "") & ""
 
       If caa > 0 Then
-        ' The same caa value is passed as the key to every SaRead call in this branch.
-        sh.Cells(8, 3).Text = "○ 당월미수 : " + DBUtil.SaRead("var51", caa, False) + (vbCrLf & "○ ") + DBUtil.SaRead("col51", caa, False)
+        ' The same mCust value is passed as the key to every SaRead call in this branch.
+        sh.Cells(8, 3).Text = "○ 당월미수 : " + DBUtil.SaRead("var51", mCust, False) + (vbCrLf & "○ ") + DBUtil.SaRead("col51", mCust, False)
 
 
-        sh.Cells(12, 0).Text = DBUtil.SaRead("col51", caa, False).ToString + DBUtil.SaRead("col52", caa, False)
+        sh.Cells(12, 0).Text = DBUtil.SaRead("col51", mCust, False).ToString + DBUtil.SaRead("col52", mCust, False)
 
       Else
         sh.Cells(8, 3).Text = ""
