@@ -100,8 +100,7 @@ Partial Public Class Cilutil
                         Case "볼트규격"
                             mBigo &= "" & prtASPACE(mName, wst(i)(1), "")
                         Case "대분류명"
-                            ' mBoxCnt, the BoxInqty value, is passed to F대분류명 here, not BOXDATA.
-                            mBigo &= "" & prtASPACE(F대분류명(mBoxCnt), wst(i)(1), "")
+                            mBigo &= "" & prtASPACE(F대분류명(ItemRead("대분류", mBoxData, False, False)), wst(i)(1), "")
                         Case "단위"
                             ' Reads the text currently shown in the 단위 cell of the same grid row,
                             ' mSel.
