@@ -69,13 +69,13 @@ Partial Public Class CMS
         ' With day 15 and amount 10000 the query carries &parr=15&pprice=10000, since the selected
         ' day text and the amount are appended as they are.
         Dim gurl As String = "ordercompleted?sp=ordetail&" _
-                                  & "&pcat=" & pays _
-                                  & "&pcode=" & util.STRT(config.svCOMPNO, "-", "") _
+                                  & "&pcat=" & Uri.EscapeDataString(pays) _
+                                  & "&pcode=" & Uri.EscapeDataString(util.STRT(config.svCOMPNO, "-", "")) _
                                   & "&parr=" & cb결재일.Text _
                                   & "&pprice=" & val _
-                                  & "&pname=" & util.STRT(config.svCOMPANY, "-", "")
+                                  & "&pname=" & Uri.EscapeDataString(util.STRT(config.svCOMPANY, "-", ""))
 
-        Process.Start("http://www.vendor.example/", gurl)
+        Process.Start("http://www.vendor.example/" & gurl)
         Me.Close()
     End Sub
 
