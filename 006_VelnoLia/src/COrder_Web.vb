@@ -586,6 +586,7 @@ Public Class COrder_Web
             Try
                 Cmd = ParamConn.CreateCommand
                 For ii = 0 To aDelete.Count - 1
+                    bCheck = False
                     If oDr.svFS_BALJU = 1 Then
                         Cmd.CommandText = "" & util.drLEFT(mDate, 2) & "" & mDate & "' AND JunNo=" & mJunNo & " AND SEQ=" & aDelete(ii)(2)
                         If Cmd.ExecuteScalar = 0 Then
@@ -630,7 +631,7 @@ Public Class COrder_Web
             blExist = False
             If Reader.Read Then
                 blExist = True
-                nSaNum = CInt(Reader("SA"))
+                nSaNum = CInt(Reader("AKey"))
                 sDumy = util.NullToStr(Reader("NAPUM"))
                 nItem = util.NullToStr(Reader("AKey"))
                 sNapum1 = util.SUBS(sDumy, 1, 8)
@@ -639,6 +640,7 @@ Public Class COrder_Web
             End If
             Reader.Close()
         Catch ex As Exception
+            If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
             sMsg의뢰 = "F전표저장: " & ex.Message
             Return sMsg의뢰
         End Try
@@ -664,17 +666,17 @@ Public Class COrder_Web
                 JU_SO = tb주문번호.Trim
                 If JU_SO = "" Then JU_SO = "빈줄입니다."
                 If blExist Then
-                    Cmd.CommandText = "UPDATE juns SET Na=?,ju7=?,Ju1=?,subcode=? WHERE left(xDate,4)='" & util.YEAR4(mDate) _
+                    Cmd.CommandText = "UPDATE juns SET S2=" & mSa & ",NK5=?,AM1=?,ju2=?,ju3=?,ju4=? WHERE left(xDate,4)='" & util.YEAR4(mDate) _
                         & "' AND FKIND=" & InWorkKind _
                         & " AND JunNo=" & mJunNo _
                         & " AND S1=" & mCust _
-                        & " AND S2=" & mSa _
-                        & " AND NK5='" & JU_SO _
-                        & "' AND AM1='" & sDumy _
-                        & "' AND ju2='" & nItem _
-                        & "' AND ju3='" & sName1 _
-                        & "' AND ju4='" & sName2 _
-                        & "' AND AKey=" & nSaNum
+                        & " AND AKey=" & nSaNum
+                    Cmd.Parameters.Clear()
+                    Cmd.Parameters.AddWithValue("@NK5", JU_SO)
+                    Cmd.Parameters.AddWithValue("@AM1", If(sDumy, String.Empty))
+                    Cmd.Parameters.AddWithValue("@ju2", If(nItem, String.Empty))
+                    Cmd.Parameters.AddWithValue("@ju3", sName1)
+                    Cmd.Parameters.AddWithValue("@ju4", sName2)
                     전산발주Str = Cmd.CommandText
                     Cmd.ExecuteNonQuery()
                 Else
@@ -843,7 +845,6 @@ Public Class COrder_Web
                 sState = ""
             End If
             Cmd.CommandText = "" & sState & "" & sNow & "" & nCustNo & "" & sJuNo & ""
-            Cmd.ExecuteNonQuery()
             Try
                 Cmd.ExecuteNonQuery()
             Catch ex As Exception
