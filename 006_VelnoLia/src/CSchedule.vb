@@ -410,11 +410,11 @@ nextt:
         ' may also download it.
         Call F기념일()
         Call F오늘기념일(DTOC4(CalDate), Holi)
-        ' F오늘기념일 only ever sets the flag to True. The flag is therefore reset before each check,
-        ' or the loop would never end.
+        ' F오늘기념일 only ever sets the flag to True. The flag is therefore set from the weekday before
+        ' each check, or the loop would never end.
         While Holi
             CalDate = CalDate.AddDays(1)
-            Holi = False
+            Holi = (CalDate.DayOfWeek() = DayOfWeek.Saturday Or CalDate.DayOfWeek() = DayOfWeek.Sunday)
             Call F오늘기념일(DTOC4(CalDate), Holi)
         End While
 
@@ -480,12 +480,12 @@ nextt:
 
         '파일이 없거나 올해 첫 사용자가 들어오면 파일을 다시 다운로드 한다. 
         If is파일다시읽기 = True OrElse System.IO.File.Exists(cFileName) = False Then
-            ' Every .ini file in XDIR is deleted before the download, not only older holiday
-            ' files. Any failure is swallowed, which leaves only the built-in entries when no file
+            ' The older cached holiday files in the KhCalendar folder are deleted before the
+            ' download. Any failure is swallowed, which leaves only the built-in entries when no file
             ' exists.
             Try
                 'XDIR에서 조건에 맞는 파일 리스트를 가져와 삭제한다
-                For Each sFileInfo In System.IO.Directory.GetFiles(config.XDIR, "*.ini")
+                For Each sFileInfo In System.IO.Directory.GetFiles(config.XDIR & "KhCalendar", "KhOptions.php_*.ini")
                     System.IO.File.Delete(sFileInfo)
                 Next
 
@@ -506,7 +506,7 @@ nextt:
                 ' The file is read with the system default encoding. Any exception, such as a line
                 ' that splits into fewer than two fields, stops reading the remaining lines but
                 ' keeps the entries already added.
-                Dim swFile As New System.IO.StreamReader(cFileName, System.Text.Encoding.Default)
+                Using swFile As New System.IO.StreamReader(cFileName, System.Text.Encoding.Default)
                 While swFile.Peek() >= 0
                     strLine = swFile.ReadLine()
 
@@ -524,6 +524,7 @@ nextt:
                     End If
 
                 End While
+                End Using
             Catch ex As Exception
 
             End Try
