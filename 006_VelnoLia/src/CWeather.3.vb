@@ -190,6 +190,8 @@ Partial Public Class CWeather직원업로드용
             ' message in cxh and skips the database write.
             cxh = "오류:" & ex.Message
             Return False
+        Finally
+            Client.Dispose()
         End Try
 
         ' This line is reached only after the whole response has been parsed, so the raw text is
