@@ -28,7 +28,7 @@ Public Class CWeatherWeb고객용다운로드
     Private m환율기준일 As String
     Private m환율문 As String
     ''' <summary>
-    ''' Sized by F환율정보 to three fewer slots than the split rate feed has pieces, then sorted before
+    ''' Sized by F환율정보 to one slot per piece from the start index onward, then sorted before
     ''' it is joined into m환율문.
     ''' </summary>
     Private m환율항목() As String
@@ -818,36 +818,36 @@ Public Class CWeatherWeb고객용다운로드
                 m환율기준일 = util.STRT(m환율기준일, "", "")
                 m환율기준일 = m환율기준일 & "" & util.YOIL(m환율기준일, False) & ""
             End If
-            ' Entries are stored at index i−3. For example, 8 pieces give an array of 5 that holds
-            ' entries 3 to 7 at indexes 0 to 4.
-            ReDim m환율항목(환율목록.Count - 1 - 3)
+            ' Entries are stored at index i−시작. For example, with 시작 = 3, 8 pieces give an array
+            ' of 5 that holds entries 3 to 7 at indexes 0 to 4.
+            ReDim m환율항목(환율목록.Count - 1 - 시작)
             ' The Select branches differ only in the prefix added before each entry, chosen from
             ' its first three characters.
             For i = 시작 To 환율목록.Count - 1
                 통화 = util.drLEFT(환율목록(i), 3)
                 Select Case 통화
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case ""
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                     Case Else
-                        m환율항목(i - 3) = "" & 환율목록(i)
+                        m환율항목(i - 시작) = "" & 환율목록(i)
                 End Select
             Next
             ' Sorting works on the prefixed text, so the prefixes set the display order.
@@ -869,8 +869,8 @@ Public Class CWeatherWeb고객용다운로드
     End Function '
 
     ''' <summary>
-    ''' Looks up one row by ID_STR in the sorted view and returns its XML. When a row is found, its
-    ''' ddate value is passed back through the ByRef ddate argument.
+    ''' Looks up one row by ID_STR in the sorted view and returns its XML. When a row is found and the
+    ''' table has a ddate column, its ddate value is passed back through the ByRef ddate argument.
     ''' </summary>
     Public Function ReadXML서버(ByVal XML코드 As String, Optional ByRef ddate As String = "") As String
         Dim xidx As Integer
@@ -883,7 +883,9 @@ Public Class CWeatherWeb고객용다운로드
         Else
             ' util.NullToStr turns a null ddate into text, so callers such as F환율정보 can test the
             ' value directly.
-            ddate = util.NullToStr(m자료테이블.DefaultView(xidx)("ddate")) '
+            If m자료테이블.Columns.Contains("ddate") Then
+                ddate = util.NullToStr(m자료테이블.DefaultView(xidx)("ddate")) '
+            End If
             Return m자료테이블.DefaultView(xidx)("XML_STR").ToString '
         End If
 
