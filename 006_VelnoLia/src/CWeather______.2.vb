@@ -77,7 +77,7 @@ Partial Public Class CWeather직원업로드용
             tbl = New DataTable()
 
             ' Column order matters because the entry loop writes by index: child k goes to column
-            ' k+1. That loop never writes the first column.
+            ' k.
             tbl.Columns.Add(New DataColumn("między_dniami", Type.GetType("System.String")))
             tbl.Columns.Add(New DataColumn("idem", Type.GetType("System.String")))
             tbl.Columns.Add(New DataColumn("curid", Type.GetType("System.String")))
@@ -108,15 +108,15 @@ Partial Public Class CWeather직원업로드용
                         Dim telcall As XmlNodeList
                         telcall = xroot.ChildNodes
 
-                        ' An entry with three children fills idem, curid and schdid. A fourth
-                        ' child overwrites doc and a fifth sets telno. A seventh child would index
-                        ' past the last column and throw.
+                        ' An entry with four children fills the date column, idem, curid and
+                        ' schdid. A fifth child overwrites doc and a sixth sets telno. An eighth
+                        ' child would index past the last column and throw.
                         For k = 0 To telcall.Count - 1
                             Dim xitem As XmlNode = telcall(k)
-                            Row(k + 1) = xitem.InnerText
+                            Row(k) = xitem.InnerText
                         Next
-                        ' schdmsg is always recomputed from telno, so any sixth child written into
-                        ' it above is lost.
+                        ' schdmsg is always recomputed from telno, so any seventh child written
+                        ' into it above is lost.
                         Row("schdmsg") = STRT(Row("telno"), "(", "-")
                         tbl.Rows.Add(Row)
 
@@ -153,6 +153,8 @@ Partial Public Class CWeather직원업로드용
             ' is stored.
             RUN_GagetEventOnline = False
             Exit Function
+        Finally
+            wcin.Dispose()
         End Try
 
         ' Reached only when the whole Try completes, so only a fully processed download is
@@ -183,7 +185,7 @@ Partial Public Class CWeather직원업로드용
 
         ' The Format output for the current time is prefixed to the fixed suffix, so this name
         ' differs from the one the online function writes.
-        Dim xfilename As String = Format(Now, "YYYY-MM-DD") & "011213.开"
+        Dim xfilename As String = Format(Now, "yyyy-MM-dd") & "011213.开"
         LOADSTR = ReadXML서버(cn, xfilename)
 
         Try
@@ -253,7 +255,7 @@ Partial Public Class CWeather직원업로드용
 
                         For k = 0 To telcall.Count - 1
                             Dim xitem As XmlNode = telcall(k)
-                            Row(k + 1) = xitem.InnerText
+                            Row(k) = xitem.InnerText
                         Next
                         Row("schdmsg") = STRT(Row("telno"), "(", "-")
 
@@ -288,6 +290,8 @@ Partial Public Class CWeather직원업로드용
             ' by this call.
             RUN_GagetEventCached = False
             Exit Function
+        Finally
+            wcin.Dispose()
         End Try
 
         ' Writes only text that was downloaded, and passes False where the online function passes
