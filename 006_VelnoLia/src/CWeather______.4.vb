@@ -276,10 +276,10 @@ Partial Public Class CWeather직원업로드용
                 End If
             Next
 
-            ' Update sends the added and modified rows, and the empty Catch means any failure
-            ' passes silently.
+            ' Update sends the added and modified rows, and any failure is recorded in cxh.
             SDA.Update(dstData)
         Catch ex As Exception
+            cxh = "직원동기화 작업도중 문제발생 [" & ex.Message
         End Try
     End Sub
 
