@@ -94,7 +94,7 @@ Partial Public Class CWeather직원업로드용
             cxh = "기상청 자료 오류 발생  : " & ex.Message : Return False
         End Try
         ' The raw reply is stored only after a successful parse.
-        WriteXML서버(a, xxw, ss, True)
+        WriteXML서버(a, bbb, ss, True)
         Return True
     End Function
     ''' <summary>
@@ -118,7 +118,7 @@ Partial Public Class CWeather직원업로드용
         Dim t1, t2, t3 As String
         ' There are three candidate keys: the current date and hour, the same date with 06, and
         ' the previous date with 22.
-        t1 = Format(Now(), "yyyyMMddhh")
+        t1 = Format(Now(), "yyyyMMddHH")
         t2 = Format(Now(), "yyyyMMdd") & "06"
         t3 = Format(Now().AddDays(-1), "yyyyMMdd") & "22" ' 전날 22시 자료. 1시간 적은 수임
         tk = t1
@@ -131,7 +131,11 @@ Partial Public Class CWeather직원업로드용
                 Dim fff = Format(Now(), "yyyyMMdd")
                 Dim xurl As String = "http://www.kma.go.kr/wid/queryDFSRSS.jsp?gridx=60&gridy=127&day=1&hour=" & fff & "24"
                 cS.Encoding = Encoding.UTF8
-                ss = cS.DownloadString(xurl)
+                Try
+                    ss = cS.DownloadString(xurl)
+                Catch ex As Exception
+                    cxh = "기상청 자료 오류 발생  : " & ex.Message
+                End Try
             Else
                 d4 = True
             End If
@@ -224,6 +228,8 @@ Partial Public Class CWeather직원업로드용
         Try
             xxr = cS.DownloadString(url)
         Catch ex As Exception
+            cxh = "#003.환율 다운로드 오류  : " & ex.Message
+            Return False
         End Try
 
         ' The page is split on LF first. If that gives fewer than seven pieces, it is split again
