@@ -123,7 +123,7 @@ Partial Public Class CWeather직원업로드용
                 ' Prefixes a number chosen by the line's leading characters so that Array.Sort
                 ' groups the line types. The sort compares strings, not numbers, so a "14" prefix
                 ' does not land after "9" lines.
-                Select Case drLEFT(CStr(ar强化道天气(i)), 3)
+                Select Case drLEFT(CStr(ar强化道天气(i)), 4)
                     Case "<AP>"
                         dg강화도날씨3(i - 3) = "-1" & ar强化道天气(i)
                     Case "<Cr>"
@@ -245,10 +245,10 @@ Partial Public Class CWeather직원업로드용
             XMLDOC.LoadXml(XML서버값)
             xmlText = XMLDOC.SelectSingleNode("//response/body/dataType").InnerText
             Dim xmlText2 As String = XMLDOC.SelectSingleNode("//response/body/numOfRows").InnerText
-            ' Stops when drAT finds "XML" in the dataType text. The document is then reloaded from
-            ' the numOfRows text before the body is walked.
-            If drAT("XML", xmlText, False) > 0 Then Exit Sub
-            XMLDOC.LoadXml(xmlText2)
+            ' Stops when drAT does not find "XML" in the dataType text. The document is then reloaded from
+            ' the server text before the body is walked.
+            If drAT("XML", xmlText, False) = 0 Then Exit Sub
+            XMLDOC.LoadXml(XML서버값)
 
             xmlNode_Body = XMLDOC.SelectSingleNode("//response/body")
             If Not xmlNode_Body.HasChildNodes Then Exit Sub
