@@ -118,8 +118,8 @@ Partial Public Class CWeather직원업로드용
             F현재날씨XML_직원업로드용_초단기실황(HostConn, 지역)
             F현재날씨XML_직원업로드용_초단기예보(HostConn, 지역)
             cxt(HostConn, 지역)
-            For 순번 = 0 To m지역목록.Count - 1
-                c지역 = m지역목록.Item(순번)(0)
+            For n As Integer = 0 To m지역목록.Count - 1
+                c지역 = m지역목록.Item(n)(0)
                 cxv(HostConn, c지역)
             Next
             cya(HostConn)
@@ -186,11 +186,11 @@ Partial Public Class CWeather직원업로드용
         m인코딩키 = System.Web.HttpUtility.UrlEncode(m서비스키, System.Text.Encoding.GetEncoding(enOkNhWuVuCNOPbMVj.eaFkVdCf4(323164)))
         Dim c주소 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323178) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323352) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323378) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323404) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323420) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323432)
 
-        ' At 00:xx the hour becomes -1, so it is clamped to 0 and the date moves back one day
+        ' At 00:xx the hour becomes -1, so it is set to 23 and the date moves back one day
         ' before c주소1 is built.
         i时 = Now.Hour - 1
         If i时 < 0 Then
-            i时 = 0
+            i时 = 23
             d날짜 = d날짜.AddDays(-1)
         End If
 
@@ -262,7 +262,7 @@ Partial Public Class CWeather직원업로드용
         i전시时 = Now.Hour - 1
 
         If i전시时 < 0 Then
-            i전시时 = 0
+            i전시时 = 23
             d전시날짜 = d날짜.AddDays(-1)
         End If
 
