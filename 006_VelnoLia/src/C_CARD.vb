@@ -83,6 +83,7 @@ Partial Public Class C카드단말기
             ElseIf util.cfg숫자("카드사정보", "카드사PORT", "") = 2 Or util.cfg숫자("카드사정보", "카드사PORT", "") = 3 Then
             Else
                 MsgBox("카드 PORT정보 미일치 오류" & d, MsgBoxStyle.Critical, "카드사PORT : " & util.cfg숫자("카드사정보", "카드사PORT", ""))
+                KiccDLL.epDisConnect()
                 Exit Sub
             End If
 
