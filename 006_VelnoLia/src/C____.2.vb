@@ -215,11 +215,12 @@ Public Class C매장재고
             abgl = Util.drLEFT(abgl, abgl.Length - 1) : abgu = Util.drLEFT(abgu, abgu.Length - 1) : abgv = Util.drLEFT(abgv, abgv.Length - 1)
 
             oConn = New System.Data.OleDb.OleDbConnection(ConnStr) : oConn.Open()
+            Try
 
             abgm = "SELECT ITEMCODE, CUST, PICEA, PICE_B, PICE_E FROM cust_item WHERE CUST IN (" + abgl + ")"
             oda = New System.Data.OleDb.OleDbDataAdapter(abgm, oConn)
             dtd = New DataTable() : oda.Fill(dtd)
-            dtd.DefaultView.Sort = "CUST,ITEMCODE"
+            dtd.DefaultView.Sort = "CUST"
 
             ' Each caption is a run of fixed-width pieces, one per branch in abgr order, so each
             ' piece sits over the same-width cell segment built by the value functions. A blank
@@ -227,8 +228,8 @@ Public Class C매장재고
             abgo = "" : abgp = "" : abgq = ""
             For i = 0 To CInt(abgr.Count - 1)
                 ic = dtd.DefaultView.Find(abgr.Item(i))
-                With dtd.DefaultView.Item(ic)
-                    If ic > -1 Then
+                If ic > -1 Then
+                    With dtd.DefaultView.Item(ic)
                         If Util.NullToStr(.Item("PICEA")).Trim.Length > 0 Then
                             abgo += Util.prtRSPACE(.Item("PICEA"), xxPICEA.Length)
                             abgp += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
@@ -238,8 +239,8 @@ Public Class C매장재고
                             abgp += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
                             abgq += Util.prtRSPACE(.Item("PICE_E"), 5 + xxPICEA.Length)
                         End If
-                    End If
-                End With
+                    End With
+                End If
             Next i
             ' The order matters: abgx replaces abgc with stock rows and its search key, and only
             ' then does abgz add transactions onto it. The box type 2 pass repeats this into abgd
@@ -247,7 +248,9 @@ Public Class C매장재고
             Me.abgx(oConn, False, 1)
             Me.abgz(oConn)
             If abge Then Me.abgx(oConn, False, 2) : Me.abgz(oConn, 2)
-            oConn.Close()
+            Finally
+                oConn.Close()
+            End Try
         Else
             abgf = False
         End If
@@ -561,14 +564,18 @@ zzSkip:
         End If
 
         str = "SELECT EMPNO,CUST,ITEMCODE,NIWAMT,WAMT,CUST2,ITEMGROUP"
-        ' The monthly columns are added to abgc and zeroed before any transaction is merged,
+        ' The monthly columns are added to abgc and abgd where missing, and zeroed before any transaction is merged,
         ' because abha adds into them.
         If Me.pis월별재고산출 Then
             Dim i As Integer, icount As Integer
             For i = 1 To 12
-                abgc.Columns.Add(New DataColumn("CUST_WAMT" & Util.STRZERO(i, 2)))
-                For icount = 0 To CInt(abgc.Rows.Count - 1)
-                    abgc.Rows.Item(icount).Item("CUST_WAMT" & Util.STRZERO(i, 2)) = 0
+                For Each mt As DataTable In New DataTable() {abgc, abgd}
+                    If mt IsNot Nothing AndAlso Not mt.Columns.Contains("CUST_WAMT" & Util.STRZERO(i, 2)) Then
+                        mt.Columns.Add(New DataColumn("CUST_WAMT" & Util.STRZERO(i, 2)))
+                        For icount = 0 To CInt(mt.Rows.Count - 1)
+                            mt.Rows.Item(icount).Item("CUST_WAMT" & Util.STRZERO(i, 2)) = 0
+                        Next
+                    End If
                 Next
             Next
             str += ",TDATE"
@@ -604,7 +611,7 @@ zzSkip:
 
     ''' <summary>
     ''' The first pass merges NIWAMT and pass 2 merges WAMT. In monthly mode the month is characters
-    ''' 4-5 of TDATE.
+    ''' 3-4 of TDATE.
     ''' </summary>
     Private Sub abgz(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Integer = 1)
         Dim icust, ifieldname As Integer, idec, idec2 As Decimal
@@ -614,7 +621,7 @@ zzSkip:
         For i = 0 To CInt(abgb.Rows.Count - 1)
             With abgb.Rows.Item(i)
                 If pis월별재고산출 Then
-                    MM = Util.SUBS(.Item("TDATE"), 4, 2)
+                    MM = Util.SUBS(.Item("TDATE"), 3, 2)
                 End If
                 iempno = .Item("EMPNO")
                 icust = .Item("CUST")
