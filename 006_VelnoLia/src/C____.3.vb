@@ -115,6 +115,7 @@ Public Class C본사재고
 
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
         conn.Open()
+        Try
 
         ' This must be assigned before the two calls below, since both build their queries from
         ' ddate조건.
@@ -145,7 +146,10 @@ Public Class C본사재고
 
             End With
         Next
-        conn.Close()
+        ocmd.Dispose()
+        Finally
+            conn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Copies each row's 품목코드 into a new string column 검색컬럼 and sorts DefaultView on it, so later
@@ -306,6 +310,7 @@ Public Class C본사재고
 
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
         conn.Open()
+        Try
         '대분류코드 아이템에서 구하기 -재고 빠른처리
         If p대분류코드 = -1 Then
             p대분류코드 = ItemUT.ItemReadFast(conn, "daecode", p품목코드, False, False)
@@ -387,7 +392,9 @@ Public Class C본사재고
         Next
         ret(1) = y전표누적
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
         Return ret
     End Function
