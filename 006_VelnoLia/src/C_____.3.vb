@@ -228,6 +228,7 @@ Partial Public Class C카드단말기
             Call KiccDLL.epReqInit()
         Catch exc As Exception
             MsgBox("카드단말기를 먼저 설치하세요.", MsgBoxStyle.Critical, "Init err")
+            KiccDLL.epDisConnect()
             Return pCardResult
         End Try
 
@@ -235,6 +236,7 @@ Partial Public Class C카드단말기
             Call KiccDLL.epReqClear()
         Catch exc As Exception
             MsgBox("카드단말기를 먼저 설치하세요.", MsgBoxStyle.Critical, "clear err")
+            KiccDLL.epDisConnect()
             Return pCardResult
         End Try
 
@@ -265,6 +267,9 @@ Partial Public Class C카드단말기
             ' Request data is built by dch only when the reply starts with "**:000".
             If Mid(rcvSTR.Value, 1, 6) = "**:000" Then
                 StrTmp = dch()
+            Else
+                KiccDLL.epDisConnect()
+                Return pCardResult
             End If
         Else '신용카드 등록
 
@@ -324,6 +329,8 @@ Partial Public Class C카드단말기
                 KiccDLL.epSetKiccPort("")
             Else
                 MsgBox("카드단말기 연결 오류입니다.    ip=" & i에러번호, MsgBoxStyle.Critical, "Connect error")
+                사인전자서명.Dispose()
+                KiccDLL.epDisConnect()
                 Return pCardResult
             End If
         End If
