@@ -85,6 +85,7 @@ Partial Public Class C카드단말기
             Dim result1 As Integer = 0
             ' Every later FDK call uses the handle in FID1 until FDK_Destroy releases it.
             FID1 = FirstDataDLL.FDK_Creat()
+            Try
             FirstDataDLL.FDK_Input(FID1, "RE", Code_str)
             ' The result code only chooses which message box appears; the outputs below are read
             ' and returned whatever the result is.
@@ -107,7 +108,9 @@ Partial Public Class C카드단말기
             Temp_dt1.Rows.Add(New Object() {"단말기", FirstDataDLL.FDK_OutputSimple(FID1, "TID")})
             Temp_dt1.Rows.Add(New Object() {"승인No", FirstDataDLL.FDK_OutputSimple(FID1, "TF")})
 
-            FirstDataDLL.FDK_Destroy(FID1)
+            Finally
+                FirstDataDLL.FDK_Destroy(FID1)
+            End Try
             Return Temp_dt1
         Catch ex As Exception
             MsgBox("인화지 문자열 출력의 실패입니다." & ex.ToString)
@@ -127,6 +130,7 @@ Partial Public Class C카드단말기
             Dim FID1 As Integer
             Dim result1 As Integer = 0
             FID1 = FirstDataDLL.FDK_Creat()
+            Try
 
             ' All four values are passed under the same "RE" key in this order, and then the
             ' request is run with "SO". The result only appears in a message box and is not
@@ -143,7 +147,9 @@ Partial Public Class C카드단말기
             Else
                 MsgBox("데이터 분석 실패")
             End If
-            FirstDataDLL.FDK_Destroy(FID1)
+            Finally
+                FirstDataDLL.FDK_Destroy(FID1)
+            End Try
         Catch ex As Exception
             MsgBox("인화지 문자열 출력의 실패입니다." & ex.ToString())
             Throw ex
