@@ -173,9 +173,10 @@ Public Class C팩스거래표 : Inherits System.Drawing.Printing.PrintDocument
                     H = util.drVAL(REc(3), True)
                     Dim rect2 As New Rectangle(X, Y, W, H)
                     If System.IO.File.Exists(config.XDIR & REc(4).Trim) = True Then
-                        Dim img확인 As Image = Image.FromFile(config.XDIR & REc(4).Trim)
+                        Using img확인 As Image = Image.FromFile(config.XDIR & REc(4).Trim)
                         e.Graphics.DrawImage(img확인, rect2)
                         g.DrawImage(img확인, rect2)
+                        End Using
                     End If
                 Catch ex As Exception
                 End Try
@@ -185,6 +186,8 @@ Public Class C팩스거래표 : Inherits System.Drawing.Printing.PrintDocument
             ' page 1 of the spread's own print layout.
             Fp거래표양식.OwnerPrintDraw(e.Graphics, rect, 0, 1)
             Fp거래표양식.OwnerPrintDraw(g, rect, 0, 1)
+            g.Dispose()
+            bmp.Dispose()
         End If
 
         ' Example: with PageStart=2, PageEnd=3 and TotalPage=5, the calls number pages 1, 2 and 3
@@ -263,11 +266,11 @@ Public Class C팩스거래표 : Inherits System.Drawing.Printing.PrintDocument
                 MainUt.F도장읽기(img도장, VatUtil.sv공급자대체("전자자료.SBMGONGDOJANG", "", "", False, nDojang))
                 .Cells(2, 2, 7, 5).CellType = TextCellType1
                 .Cells(2, 2).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSANG", "", "", False, nDojang)
-                .Cells(4, 2).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSANG", "", "", False, nDojang)
-                .Cells(4, 6).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSANG", "", "", False, nDojang)
-                .Cells(6, 2).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSANG", "", "", False, nDojang)
-                .Cells(7, 2).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSANG", "", "", False, nDojang)
-                .Cells(7, 5).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSANG", "", "", False, nDojang)
+                .Cells(4, 2).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSADR", "", "", False, nDojang)
+                .Cells(4, 6).Text = VatUtil.sv공급자대체("전자자료.SBMGONGYOUP", "", "", False, nDojang)
+                .Cells(6, 2).Text = VatUtil.sv공급자대체("전자자료.SBMGONGUPTA", "", "", False, nDojang)
+                .Cells(7, 2).Text = VatUtil.sv공급자대체("전자자료.SBMGONGJONG", "", "", False, nDojang)
+                .Cells(7, 5).Text = VatUtil.sv공급자대체("전자자료.SBMGONGSACP", "", "", False, nDojang)
             Else
                 MainUt.F도장읽기(img도장, VatUtil.sv공급자대체("전자자료.SBMGONGDOJANG", p지점이동공급자, "", False, 0))
                 .Cells(2, 2, 7, 5).CellType = TextCellType1
@@ -403,6 +406,7 @@ Public Class C팩스거래표 : Inherits System.Drawing.Printing.PrintDocument
                 ' With the Reg setting at 1, a row turns red when D(0,185) or D(0,186) is
                 ' negative.
                 If util.cfg숫자("Reg", "", "") = 1 Then
+                    .Rows(i + 8).ForeColor = Color.Empty
                     If util.drVAL(FpS.Cells(ii, f.pos("D(0,185)" & util.PSTR(i), True, True)).Text, True) < 0 OrElse util.drVAL(FpS.Cells(ii, f.pos("D(0,186)" & util.PSTR(i), True, True)).Text, True) < 0 Then
                         .Rows(i + 8).ForeColor = Color.Red
                     End If
