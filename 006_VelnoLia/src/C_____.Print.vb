@@ -259,6 +259,7 @@ Partial Public Class C카드단말기
             ' above that Close.
             Dim conTran As New OleDb.OleDbConnection(config.ConnStr)
             conTran.Open()
+            Try
             Dim s전표번호 As Integer
             ' The numbered-column layout needs all of these: the horizontal layout, at least one
             ' sheet row, and the setting equal to 1. Only in this case is tb전표명 loaded and the
@@ -850,6 +851,9 @@ Partial Public Class C카드단말기
             End If
             ' The entire slip, with both copies when present, goes to dci as one string.
             dci(s한줄)
+            Finally
+                conTran.Close()
+            End Try
         End If
     End Sub
 
