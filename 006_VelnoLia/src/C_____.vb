@@ -195,6 +195,7 @@ Public Class C이미지양식
                     _PDoc.PrinterSettings.PrinterName = 프린터명
                 Else
                     Dim DX As New PrintDialog
+                    DX.Document = _PDoc
                     If cfgFORMDIRECT = 2 Then
                         If DX.ShowDialog() = DialogResult.Cancel Then
                             ok확인 = False
@@ -441,6 +442,7 @@ Public Class C이미지양식
             aG.PageScale = 0.01
             aG.TranslateTransform(-MI.Left, -MI.Top)
 
+            If p인쇄양식 IsNot Nothing Then p인쇄양식.Dispose()
             ' An empty 상품명 selects the deposit-slip form. See SetDBField for when that happens.
             If pDHash.Item("상품명") = "" Then
                 '입금표 양식
@@ -547,6 +549,8 @@ Public Class C이미지양식
 
                 End If
             End If
+            aG.Dispose()
+            aBMP.Dispose()
         End If
 
 
@@ -679,7 +683,7 @@ Public Class C이미지양식
     End Sub
     Private Sub _PDoc_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles _PDoc.EndPrint
         '작업 파일 삭제
-        If Not File.Exists(PrtFile) Then
+        If File.Exists(PrtFile) Then
             File.Delete(PrtFile)
         End If
 
