@@ -116,6 +116,7 @@ Public Class C이미지거래표
 		config.PageStart = 1
 		config.PageEnd = 99999
 		config.TotalPage = svSheet.RowCount
+		config.Page = 0
 
 		Dim svCfgPRT As String = util.cfgRead("호환프린터", "", "").TrimEnd
 		Dim PrintOK As Boolean = True
@@ -166,6 +167,7 @@ Public Class C이미지거래표
 					PDoc.PrinterSettings.PrinterName = svCfgPRT
 				Else
 					Dim dlg As New PrintDialog
+					dlg.Document = PDoc
 					If config.cfgFORMDIRECT = 2 Then
 						If dlg.ShowDialog() = DialogResult.Cancel Then
 							PrintOK = False
@@ -392,6 +394,7 @@ Public Class C이미지거래표
 			' The text-only layout uses the 48 images. Otherwise plain paper uses the 15UpDown
 			' image and the other outputs use the half image, with _ext variants whenever
 			' n개별환경 is 1.
+			If Gfx IsNot Nothing Then Gfx.Dispose()
 			If is거래표문자만 Then
 				If n개별환경 = 1 Then
 					If is문자발송 Then
@@ -482,6 +485,7 @@ Public Class C이미지거래표
 			' Each drawn page is saved as a JPEG named by util.STRZERO(config.Page, 3) in a
 			' fixed temp folder. Saving again under the same name replaces the earlier file.
 			pageBmp.Save("C:\LormeLia\temp\" & util.STRZERO(config.Page, 3) & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+			g.Dispose()
 			pageBmp.Dispose()
 
 		End If
@@ -820,8 +824,16 @@ Public Class C이미지거래표
 		If config.cfgKSINIT >= 1 Then
 			For i추가 = 0 To al품목.Count - 1
 				i행 = n품목줄수 - (al품목.Count - 1 - i추가)
-				If (str품명 & str규격 & str수량 & str단가 & str금액).Trim = "" Then
-					왼쪽출력(gp, al품목(i추가), PFONT1, bColor, x1item, F세로위치(10 + i행), MM변환(92), y간격)
+				str품명 = svSheet.Cells(nowRow, fDB.pos("품명" & util.PSTR(i행), True, True)).Text
+				str규격 = svSheet.Cells(nowRow, fDB.pos("규격" & util.PSTR(i행), True, True)).Text
+				str수량 = svSheet.Cells(nowRow, fDB.pos("수량" & util.PSTR(i행), True, True)).Text
+				str단가 = svSheet.Cells(nowRow, fDB.pos("단가" & util.PSTR(i행), True, True)).Text
+				str금액 = svSheet.Cells(nowRow, fDB.pos("금액" & util.PSTR(i행), True, True)).Text
+				If str품명.Trim = "-" Then
+					str품명 = "" : str규격 = "" : str수량 = "" : str단가 = "" : str금액 = ""
+				End If
+				If i행 > svlineCNT OrElse (str품명 & str규격 & str수량 & str단가 & str금액).Trim = "" Then
+					왼쪽출력(gp, al품목(i추가), PFONT1, bColor, x1item, F세로위치(10 + i행 + add세로) + add세로2, MM변환(92), y간격)
 				End If
 			Next
 		End If
@@ -957,36 +969,39 @@ Public Class C이미지거래표
 	End Function
 
 	Private Sub 가운데출력R(ByVal gp As Graphics, ByVal s문자 As String, ByVal s폰트 As Font, ByVal s색상 As Brush, ByVal x가로 As RectangleF)
-		Dim drawFormat As New StringFormat()
+		Using drawFormat As New StringFormat()
 		drawFormat.Alignment = StringAlignment.Center
 		' LineAlignment Center centres the text vertically in the box, so a height of y간격 * 2
 		' centres it across two rows.
 		drawFormat.LineAlignment = StringAlignment.Center
 		gp.DrawString(s문자, s폰트, s색상, x가로, drawFormat)
+		End Using
 	End Sub
 	Private Sub 가운데출력(ByVal gp As Graphics, ByVal s문자 As String, ByVal s폰트 As Font, ByVal s색상 As Brush, ByVal x좌표 As Single, ByVal y좌표 As Single, ByVal w시작좌표 As Single, ByVal h시작좌표 As Single)
 		Dim draw영역 As New RectangleF(x좌표, y좌표, w시작좌표, h시작좌표)
 		가운데출력R(gp, s문자, s폰트, s색상, draw영역)
 	End Sub
 	Private Sub 오른쪽출력R(ByVal gp As Graphics, ByVal s문자 As String, ByVal s폰트 As Font, ByVal s색상 As Brush, ByVal x가로 As RectangleF)
-		Dim drawFormat As New StringFormat()
+		Using drawFormat As New StringFormat()
 		' Far alignment puts the text's right edge at the box's right edge, so numbers line up
 		' in their columns.
 		drawFormat.Alignment = StringAlignment.Far
 		drawFormat.LineAlignment = StringAlignment.Center
 		gp.DrawString(s문자, s폰트, s색상, x가로, drawFormat)
+		End Using
 	End Sub
 	Private Sub 오른쪽출력(ByVal gp As Graphics, ByVal s문자 As String, ByVal s폰트 As Font, ByVal s색상 As Brush, ByVal x좌표 As Single, ByVal y좌표 As Single, ByVal w시작좌표 As Single, ByVal h시작좌표 As Single)
 		Dim draw영역 As New RectangleF(x좌표, y좌표, w시작좌표, h시작좌표)
 		오른쪽출력R(gp, s문자, s폰트, s색상, draw영역)
 	End Sub
 	Private Sub 왼쪽출력R(ByVal gp As Graphics, ByVal s문자 As String, ByVal s폰트 As Font, ByVal s색상 As Brush, ByVal x가로 As RectangleF)
-		Dim drawFormat As New StringFormat()
+		Using drawFormat As New StringFormat()
 		' Near alignment starts the text at the box's left edge; text wider than the box wraps
 		' within it.
 		drawFormat.Alignment = StringAlignment.Near
 		drawFormat.LineAlignment = StringAlignment.Center
 		gp.DrawString(s문자, s폰트, s색상, x가로, drawFormat)
+		End Using
 	End Sub
 
 	Private Sub 왼쪽출력(ByVal gp As Graphics, ByVal s문자 As String, ByVal s폰트 As Font, ByVal s색상 As Brush, ByVal x좌표 As Single, ByVal y좌표 As Single, ByVal w시작좌표 As Single, ByVal h시작좌표 As Single)
