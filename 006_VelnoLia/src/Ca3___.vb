@@ -309,6 +309,7 @@ Public Class C이메일_문자_일반용지거래표
                         pb직인 = System.Drawing.Image.FromFile(config.XDIR & 자료(4).Trim)
                         e.Graphics.DrawImage(pb직인, Rect7)
                         g2.DrawImage(pb직인, Rect7)
+                        pb직인.Dispose()
                     End If
                 Catch ex As Exception
 
@@ -388,6 +389,7 @@ Public Class C이메일_문자_일반용지거래표
             End If
 
             ' The bitmap is released every page; a new one is created for the next call.
+            g2.Dispose()
             bmp.Dispose()
 
         End If
@@ -779,6 +781,8 @@ Public Class C이메일_문자_일반용지거래표
                         ' The total cell is filled from 자동계 only when 합계계 is nonzero.
                         If util.drVAL(CStr(qty), True) <> 0 Then
                             .Cells(nLine + 9, 23).Text = FpS.Cells(LineStr, f.pos("자동계", True, True)).Text
+                        Else
+                            .Cells(nLine + 9, 23).Text = ""
                         End If
                 End Select
             End If
