@@ -79,11 +79,14 @@ Public Class CaptureScreen
 
                 '      TO SAVE SCREENSHOT INTO A FILE
                 notation.Save(config.XDIR + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(169942), System.Drawing.Imaging.ImageFormat.Png)
+                screenshot.Dispose()
+                notation.Dispose()
 
-                ' The window is restored only after the PNG has been saved.
+                ' On success the window is restored only after the PNG has been saved.
                 Me.WindowState = FormWindowState.Normal
             Catch ex As Exception
-                ' Any failure in capture or save shows a message and skips the upload.
+                ' Any failure in capture or save restores the window, shows a message and skips the upload.
+                Me.WindowState = FormWindowState.Normal
                 MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(169972))
                 Exit Sub
             End Try
@@ -330,13 +333,13 @@ Public Class CaptureScreen
     Private Sub tb질문자_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb질문자.GotFocus
         If Not tb질문자.ReadOnly Then
             tb질문자.BackColor = ColorTranslator.FromHtml(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(171634))
-            tb메일.ImeMode = ImeMode.Hangul
+            tb질문자.ImeMode = ImeMode.Hangul
         End If
     End Sub
 
     Private Sub tb질문_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb질문.GotFocus
         If Not tb질문.ReadOnly Then
-            tb메일.ImeMode = ImeMode.Hangul
+            tb질문.ImeMode = ImeMode.Hangul
         End If
     End Sub
 
