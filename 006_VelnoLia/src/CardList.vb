@@ -262,7 +262,8 @@ Public Class CardList
         Cursor = Cursors.WaitCursor
 
         frmSUB = New frmPRINT()
-        config.al독립폼.Add(New Object() {frmSUB, ""})
+        Dim sub항목 As Object() = New Object() {frmSUB, ""}
+        config.al독립폼.Add(sub항목)
         frmSUB.Text = Me.Text
         frmSUB.Title = frmSUB.Text
         brF = FreeFormUtil.F051_카드기입장(52)
@@ -285,6 +286,7 @@ Public Class CardList
         ' and nothing is shown.
         If FreeFormUtil.CHK_FORM(nFields, brF.GetUpperBound(0), rowData) = False Then
             Cursor = Cursors.Arrow
+            F인쇄폼해제(sub항목)
             Exit Sub
         End If
         ReDim frmSUB.spFIELD(nFields - 1, 4)
@@ -389,9 +391,9 @@ Public Class CardList
         If rd동시출력.Checked = True Then
             br매입매출 = ""
         ElseIf rd매출.Checked Then
-            br매입매출 = " AND CARD_LIST.MAECHUL = 1"
+            br매입매출 = " AND CARD_LIST.MAECHUL = 0"
         ElseIf rd매입.Checked Then
-            br매입매출 = " AND CARD_LIST.MAECHUL = 2"
+            br매입매출 = " AND CARD_LIST.MAECHUL <> 0"
         End If
 
         ' Index 0 means all kinds; index n filters on kind = n - 1. For example, the fourth entry,
@@ -417,7 +419,7 @@ Public Class CardList
             br복수공급자 = ""
         Else
             ' Matches suppliers whose gong starts with the first 12 characters of the combo text.
-            br복수공급자 = " WHERE CARD_LIST.gong LIKE '" + drLEFT(cb복수공급자선택.Text, 12) + "%'"
+            br복수공급자 = " AND CARD_LIST.gong LIKE '" + drLEFT(cb복수공급자선택.Text, 12) + "%'"
         End If
 
         ' Index 0 adds nothing; index 1 keeps SEMU_CH '1'; index 2 keeps SEMU_CH '1' through '4'.
@@ -427,10 +429,10 @@ Public Class CardList
                 br입력방법 = ""
 
             Case 1  '@입력방법    ="분리"
-                br입력방법 = " WHERE (CARD_LIST.SEMU_CH ='1')"
+                br입력방법 = " AND (CARD_LIST.SEMU_CH ='1')"
 
             Case 2  '@입력방법    ="통합/분리"
-                br입력방법 = " WHERE (CARD_LIST.SEMU_CH IN('1','2','3','4')) "
+                br입력방법 = " AND (CARD_LIST.SEMU_CH IN('1','2','3','4')) "
 
         End Select
 
@@ -497,7 +499,7 @@ Public Class CardList
                     ",CARD_LIST.GUNGJE,CARD_LIST.BONSA,CARD_LIST.FIXGUM,CARD_LIST.sev,CARD_LIST.txt1 " & _
                     ",CARD_LIST.bigo,CARD_LIST.SALE_NO,CARD_LIST.encode,CARD_LIST.CODE2,CARD_LIST.cuserid " & _
                     ",CARD_LIST.indate1,CARD_LIST.txt2,CARD_LIST.txt3,CARD_LIST.txt4,CARD_LIST.cmemo " & _
-                    ",CARD_LIST.txt5,CARD_LIST.txt7,CARD_LIST.txt8,CARD_LIST.txt9,CorpInfo.JUSO_GEPUMCODE as 사업자번호" & _
+                    ",CARD_LIST.txt5,CARD_LIST.txt7,CARD_LIST.txt8,CARD_LIST.txt9,CARD_LIST.CPRN,CorpInfo.JUSO_GEPUMCODE as 사업자번호" & _
                     " FROM CARD_LIST INNER JOIN CorpInfo ON CARD_LIST.GONG = CorpInfo.NAME " & _
                     " WHERE CARD_LIST.SALE_NO >0" & brS & " " & _
                     br거래처 & br매입매출 & br건별 & br세무종류 & br복수공급자 & br입력방법 & " " & 정렬
@@ -514,12 +516,14 @@ Public Class CardList
             drCards.Fill(dtCards)
         Catch ex As Exception
             Cursor = Cursors.Arrow
+            F인쇄폼해제(sub항목)
             MsgBox(ex.Message)
             Exit Sub
         End Try
 
         If dtCards.Rows.Count = 0 Then
             Cursor = Cursors.Arrow
+            F인쇄폼해제(sub항목)
             MsgBox("해당내역이 없습니다.") : Exit Sub
         End If
 
@@ -595,6 +599,11 @@ Public Class CardList
         ' MDI child of config.n메인폼; otherwise it opens as a top-level window.
         If cfg숫자("개발", "FreeForm테스트", "") = 0 Then frmSUB.MdiParent = config.n메인폼
         frmSUB.Show()
+    End Sub
+
+    Private Sub F인쇄폼해제(ByVal 항목 As Object)
+        config.al독립폼.Remove(항목)
+        frmSUB.Dispose()
     End Sub
 
     Private Sub rd매입_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd매출.CheckedChanged, rd매입.CheckedChanged, rd동시출력.CheckedChanged
@@ -920,17 +929,17 @@ Public Class CardList
             End With
         Next
         ' Only rows that pass this filter are grouped. The key is the KIND text followed by the
-        ' KINDSE text, and ArrBIG keeps keys at the same index as their ArrSEV entries.
-        dtCards.DefaultView.RowFilter = "kindSE <> ''"
+        ' KIND세부 text, and ArrBIG keeps keys at the same index as their ArrSEV entries.
+        dtCards.DefaultView.RowFilter = "[KIND세부] <> ''"
         For i = 0 To dtCards.DefaultView.Count - 1
             With dtCards.DefaultView(i)
-                big = NullToStr(.Item("KIND")) + NullToStr(.Item("KINDSE"))
+                big = NullToStr(.Item("KIND")) + NullToStr(.Item("KIND세부"))
                 i1 = ArrBIG.IndexOf(big)
                 If i1 = -1 Then
                     ArrBIG.Add(big)
-                    ' Entry layout: SEV, KINDSE, count, amount including VAT, supply value. The
+                    ' Entry layout: SEV, KIND세부, count, amount including VAT, supply value. The
                     ' first row seen for a key sets the SEV shown for that key.
-                    ArrSEV.Add(New Object() {NullToStr(.Item("SEV")), NullToStr(.Item("KINDSE")), 0, 0, 0})
+                    ArrSEV.Add(New Object() {NullToStr(.Item("SEV")), NullToStr(.Item("KIND세부")), 0, 0, 0})
                     i1 = ArrBIG.Count - 1
                 End If
                 ArrSEV(i1)(2) += 1
