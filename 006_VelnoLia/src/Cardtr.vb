@@ -323,7 +323,7 @@ Partial Public Class C카드단말기
                     If config.cfgDANGA_PR = 0 Then
                         fprice = Fps가상전표.Cells(i, f전표.pos(f전표.fprice)).Text
                         If cfg숫자(CARDPRT_FLAG, DEFAULT_CARDPRT_FLAG, "") = 0 Then
-                            famt = TRG(iQty + iAmt, config.xxPICGUM)
+                            famt = TRG(iQty * iAmt, config.xxPICGUM)
                         Else
                             famt = Fps가상전표.Cells(i, f전표.pos(f전표.famt)).Text
                         End If
