@@ -27,8 +27,9 @@ Public Class ChangePWD
 
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
 
-        Dim cmd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand = Nothing
 
+        Try
         conn.Open()
         cmd = conn.CreateCommand
         cmd.CommandText = "SELECT COUNT(*) FROM T_WORKER WHERE SERIES=? AND PASSWORD=?"
@@ -56,6 +57,10 @@ Public Class ChangePWD
                 Exit Sub
             End If
         End If
+        Finally
+            If cmd IsNot Nothing Then cmd.Dispose()
+            conn.Dispose()
+        End Try
     End Sub
 
     Private Sub ChangePWD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
