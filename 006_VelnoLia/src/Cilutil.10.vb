@@ -116,11 +116,12 @@ Partial Public Class Cilutil
 
             ' The connection lives only for the print check and is closed before the modal dialog
             ' opens.
-            Dim Conn = New OleDbConnection(ConnStr) 'db접속(설정에 의해), 접속완료
-            Conn.Open() 'db접속(설정에 의해), 접속완료
             Dim NeedPrint As Boolean = False
-            NeedPrint = chk거래표인쇄(Conn, oTio.mDate, oTio.mCust, oTio.mJunNo, oTio.InWorkKind)
-            Conn.Close()
+            Using Conn As New OleDbConnection(ConnStr) 'db접속(설정에 의해), 접속완료
+                Conn.Open() 'db접속(설정에 의해), 접속완료
+                NeedPrint = chk거래표인쇄(Conn, oTio.mDate, oTio.mCust, oTio.mJunNo, oTio.InWorkKind)
+                Conn.Close()
+            End Using
             F.PCL_InfoGet = F미니프린터_인쇄정보(NeedPrint, oTio)
 
         Else
@@ -273,6 +274,7 @@ Partial Public Class Cilutil
                 F단위컬럼레코드(xR)
 
             End If
+            F.Dispose()
 
         Else
             ' On cancel the form is disposed and the row is left unchanged, and the cursor
