@@ -23,6 +23,7 @@ Partial Public Class Cilutil
     Dim oJunList As New ArrayList
 
     stdInputs = New System.IO.StreamReader(ID1884444)
+    Try
 
     Dim A As String
     Dim SR As String
@@ -88,7 +89,9 @@ Partial Public Class Cilutil
       If 조건통과 Then oJunList.Add(SR) '리스트에 추가 
 
     Loop
-    stdInputs.Close()
+    Finally
+      stdInputs.Close()
+    End Try
 
     ' When no line qualifies, only a message is shown and the slip is left unchanged.
     If oJunList.Count = 0 Then
@@ -103,6 +106,7 @@ Partial Public Class Cilutil
     ' row; it is closed after the loop.
     Dim SqlCON As OleDbConnection = New OleDbConnection(ConnStr)
     Dim SqlStr As String = ID1884592
+    Try
     SqlCON.Open()
     Dim myAdapter As OleDbDataAdapter = New OleDbDataAdapter(SqlStr, SqlCON)
     Dim dSet As DataTable = New DataTable()
@@ -277,11 +281,14 @@ Partial Public Class Cilutil
     SqlCON.Close()
 
     ' Totals are recalculated once after all rows are in; the wait cursor set earlier is restored
-    ' only on this path.
+    ' in the Finally block.
     oTio.SCR_SUM전체재계산()
     oTio.SumDisp(False)
     oTio.GoEmptyRow(-1)
-    oTio.Cursor = System.Windows.Forms.Cursors.Arrow
+    Finally
+      SqlCON.Close()
+      oTio.Cursor = System.Windows.Forms.Cursors.Arrow
+    End Try
   End Sub
 
 End Class
