@@ -12,7 +12,7 @@ Partial Public Class Cilutil
         Dim s_번호 As Array = FreeFormUtil.F022_거래명세표품목란_단위란
         Dim stID As String = "22"
         Dim s As String
-        Dim csl As String
+        Dim csl As String = stID
         Dim n2 As Integer
         Dim nb As Integer
         Dim n3 As Integer
@@ -133,7 +133,6 @@ Partial Public Class Cilutil
         w문자열 = oTio.fpS.Cells(mSel, oTio.f.pos("BIGO2", True, True)).Text : ni71.Decoding(w문자열)
         ni71.사원수수료 = wMoney
         oTio.fpS.Cells(mSel, oTio.f.pos("BIGO2", True, True)).Text = ni71.Encoding
-        oTio.fpS.Cells(mSel, oTio.f.pos("BIGO2", True, True)).Text = TRA(ni71.사원수수료)
         ' Setting mUpdate and marking STCHK with STATUS_SAVE make the changed row count as
         ' modified and due to be saved.
         oTio.mUpdate = True
