@@ -85,7 +85,7 @@ Partial Public Class Cilutil
             ' The reader is closed before oConn is reused for the item lookups in the loop.
             reader.Close()
 
-            ' With no BOM parts, every prompt answer exits. "No" also stores 1 so the prompt is
+            ' With no BOM parts, "Yes" runs on and the other answers exit. "No" also stores 1 so the prompt is
             ' skipped from then on. With that flag set to a nonzero value, the method runs on with
             ' zero part rows and recalculates totals only.
             If dataList.Count = 0 Then
@@ -98,7 +98,7 @@ Partial Public Class Cilutil
                            "- 아니오: 향후 셋트판매 진행시 '셋트판매시 상세내역이 존재 하지 않는 경우'창을 띄우지 않습니다. 별도 설정변경 메뉴를 이용해 재설정가능 합니다.", MsgBoxStyle.YesNoCancel, "환경설정에 대해 알립니다.")
 
                         Case MsgBoxResult.Yes
-                            Exit Sub
+                            ' 셋트판매를 계속 진행합니다.
                         Case MsgBoxResult.No
                             cfg("셋트판매시_상세내역_없는경우_중단여부", "1")
                             Exit Sub
@@ -123,7 +123,7 @@ Partial Public Class Cilutil
                 oRow = sRow + iCount
                 ' Rows are copied down one position from the bottom up, so each row is copied
                 ' before it is overwritten.
-                For j = nRow To oRow Step -1
+                For j = nRow + iCount To oRow Step -1
                     For k = 0 To oTio.fpS.ColumnCount - 1
                         oTio.fpS.Cells(j + 1, k).Value = oTio.fpS.Cells(j, k).Value
                     Next
@@ -227,14 +227,14 @@ Partial Public Class Cilutil
             ' otherwise round to a whole number when svFBANOL is 1 or less, use 소수올림 when it is 3,
             ' and use drINT for any other value.
             If config.svGUMSOSU >= 1 Then
-                rVAT = ROUND(dGum * rVAT, 2)
+                rVAT = ROUND(dGum * svFBUGA, 2)
             Else
                 If config.svFBANOL <= 1 Then
-                    rVAT = ROUND(dGum * rVAT, 0)
+                    rVAT = ROUND(dGum * svFBUGA, 0)
                 ElseIf config.svFBANOL = 3 Then
-                    rVAT = 소수올림(dGum * rVAT)
+                    rVAT = 소수올림(dGum * svFBUGA)
                 Else
-                    rVAT = drINT(dGum * rVAT)
+                    rVAT = drINT(dGum * svFBUGA)
                 End If
             End If
             ' oOrow is used because oRow now points at the last part row.
