@@ -104,7 +104,7 @@ Partial Public Class Cilutil
                             cm.Parameters("프로그램ID").Value = xKIND.외입
                             cm.Parameters("품목키").Value = jk
                             cm.Parameters("거래처").Value = gr1
-                            cm.Parameters("적요").Value = ""
+                            cm.Parameters("적요").Value = Guram
                             cm.Parameters("단가").Value = dan
                             cm.Parameters("수량").Value = mng
                             cm.Parameters("금액").Value = gm
@@ -246,14 +246,14 @@ Partial Public Class Cilutil
                     If Not .is입출고창고용거래() Then .fpS.Cells(R, .f.pos("ginipSAMECUST", True, True)).Value = .mJi
 
                     .fpS.Cells(R, .f.pos("GuraeCD", True, True)).Value = gura
-                    .fpS.Cells(R, .f.pos("itemJPK", True, True)).Value = ItemReadFast(cn, "select jpk from item2 where guraeCD = @gm", gura, False, False)
+                    .fpS.Cells(R, .f.pos("itemJPK", True, True)).Value = CInt(F.al리턴(j)(0))
 
                     F단위컬럼레코드(R)
                     ' Amount is quantity times price before VAT is derived, e.g. 4 × 926 = 3,704.
                     gm = mng * Danwi
 
 
-                    BanGura = ItemReadFast(cn, "select guraeCD from Item2 where JPK = @JPK", gura, False, False)
+                    BanGura = ItemReadFast(cn, "select guraeCD from Item2 where JPK = @JPK", CInt(F.al리턴(j)(0)), False, False)
                     ' VAT is zero when BanGura is 1 or 3, or when the sheet's guraeVAT is 1.
                     If BanGura = 1 Or BanGura = 3 Or .guraeVAT = 1 Then ' 수입증지인경우
                         vat = 0
@@ -262,7 +262,7 @@ Partial Public Class Cilutil
                         ' computation to make금액부가세. Otherwise VAT is the amount times svFBUGA,
                         ' rounded under svGUMSOSU and svFBANOL.
                         If cfgFJUN_GUM >= 5 Or .guraeVAT >= 3 Then
-                            make금액부가세(.InWorkKind, gura, mng, Danwi, gm, vat, .guraeVAT, BanGura, False, False, True, 0, False)
+                            make금액부가세(.InWorkKind, CInt(F.al리턴(j)(0)), mng, Danwi, gm, vat, .guraeVAT, BanGura, False, False, True, 0, False)
                         Else
                             ' With svGUMSOSU at 1 or more, VAT keeps two decimals. Otherwise
                             ' svFBANOL picks the rule: at most 1 rounds, 3 rounds up, anything
