@@ -494,7 +494,7 @@ Partial Public Class CustTeltaDex
                     lb예금주.Text = CType(ee, JsonStringValue).Value
                     lb안내.Text = "결과성공=" + lb예금주.Text
                     lb안내.ForeColor = Color.Blue
-                    Return False
+                    Return True
                 End If
 
             Next
