@@ -88,14 +88,14 @@ Partial Public Class CustTeltaDex
                 End Select
             Next
             showRow = False
-            ' Index 0 keeps every record. Index 1 keeps records whose sender value converts to
+            ' Index 0 keeps every record. Index 1 keeps records whose receivedAmt value converts to
             ' more than zero, and index 2 does the same for bankCode. Any other index, including
             ' -1 with nothing selected, keeps none.
             Select Case cb입출금.SelectedIndex
                 Case 0
                     showRow = True
                 Case 1
-                    If drVAL(sender, True) > 0 Then showRow = True
+                    If drVAL(receivedAmt, True) > 0 Then showRow = True
                 Case 2
                     If drVAL(bankCode, True) > 0 Then showRow = True
             End Select
@@ -105,7 +105,7 @@ Partial Public Class CustTeltaDex
                 fpS.Cells(rowIndex, cpv.pos("입금은행", True, True)).Text = cardNo
                 Dim depositAmount, withdrawAmount As Decimal
                 ' The values the filter tested are written here as Decimal amounts.
-                depositAmount = drVAL(sender, True)
+                depositAmount = drVAL(receivedAmt, True)
                 withdrawAmount = drVAL(bankCode, True)
                 fpS.Cells(rowIndex, cpv.pos("입금자", True, True)).Text = sender
                 fpS.Cells(rowIndex, cpv.pos("입금액", True, True)).Value = depositAmount
@@ -117,10 +117,11 @@ Partial Public Class CustTeltaDex
                 fpS.Cells(rowIndex, cpv.pos("예금주상세", True, True)).Text = balance
             End If
         Next
-        ' When no record passes, rowIndex stays -1 and the row count set from the record total is
-        ' left unchanged.
+        ' When no record passes, rowIndex stays -1 and the grid is emptied.
         If rowIndex >= 0 Then
             fpS.RowCount = rowIndex + 1
+        Else
+            fpS.RowCount = 0
         End If
         lb안내.Text = ""
         ' DoEvents lets the label and grid repaint before crj runs.
