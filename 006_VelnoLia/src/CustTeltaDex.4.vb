@@ -62,9 +62,8 @@ Partial Public Class CustTeltaDex
         DES_SUB_DES = "" : DES = "" : DES_SUB = ""
 
         For i = 0 To fpS.RowCount - 1
-            DES_SUB_DES = fpS.Cells(i, pos("DES_SUB_DES", True, True)).Text & _
-                fpS.Cells(i, pos("DES", True, True)).Text & _
-                fpS.Cells(i, pos("DES_SUB_DES", True, True)).Text
+            DES_SUB_DES = fpS.Cells(i, pos("DES_SUB", True, True)).Text & _
+                fpS.Cells(i, pos("DES", True, True)).Text
 
             fpS.Cells(i, pos("DES_SUB_DES", True, True)).Text = DES_SUB_DES
 
@@ -115,8 +114,12 @@ Partial Public Class CustTeltaDex
                 sum1 += sumIn_amt : sum2 += sumOut_amt
 
                 If sumIn_amt > 0 Then
-                    cnt2 += 1
-                    sum += sumIn_amt
+                    If sumOut_amt <= 0 Then
+                        cnt2 += 1
+                        sum += sumIn_amt
+                    Else
+                        sumInOut += sumIn_amt
+                    End If
 
                     ' OrangeRed marks receipts that were found only on the sheet and not in the
                     ' book.
@@ -131,8 +134,8 @@ Partial Public Class CustTeltaDex
                 ' Rows added this way have the Added state, so da.Update inserts only these.
                 ' Matched rows are only read, so they are never written back.
                 Dim newRow As DataRow = ds.NewRow
-                newRow("CODE") = fpS.Cells(i, pos("DES_SUB_DES", True, True)).Text
-                newRow("CODE_NAME") = coy
+                newRow("CODE") = coy
+                newRow("CODE_NAME") = fpS.Cells(i, pos("DES_SUB_DES", True, True)).Text
                 newRow("SEQ") = fpS.Cells(i, pos("SEQ", True, True)).Text : newRow("ACT_DATE") = fpS.Cells(i, pos("ACT_DATE", True, True)).Text
                 newRow("IN_AMT") = sumIn_amt
                 newRow("OUT_AMT") = fpS.Cells(i, pos("OUT_AMT", True, True)).Value
@@ -159,7 +162,7 @@ Partial Public Class CustTeltaDex
 
         ' This view keeps rows whose ACT_DATE differs from dt1, including the rows just inserted.
         ' It appends them under the existing fpS rows with the carried-over label.
-        ds.DefaultView.RowFilter = "ACT_DATE<>to_date('" & Format(dt1.Value, "yyyyMMdd") & "','yyyyMMdd')"
+        ds.DefaultView.RowFilter = "ACT_DATE<>#" & dt1.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
         ds.DefaultView.Sort = "DES ASC"
         For i = 0 To ds.DefaultView.Count - 1
             Dim dc As DataRowView = ds.DefaultView.Item(i)
