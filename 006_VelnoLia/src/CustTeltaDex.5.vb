@@ -110,10 +110,13 @@ Partial Public Class CustTeltaDex
         da.SelectCommand.Parameters.AddWithValue("?", If(cqm, ""))
         Dim dt As New DataTable
         Try
-            ' If the fill throws, the method returns quietly and the sheet keeps whatever rows it
-            ' held before.
+            ' If the fill throws, the sheet is cleared, the error is shown in red in the guide
+            ' label and the method returns.
             da.Fill(dt)
         Catch ex As Exception
+            fp가수금S.RowCount = 0
+            lb안내.Text = "조회 오류: " + ex.Message
+            lb안내.ForeColor = Color.Red
             Exit Sub
         End Try
         dt.DefaultView.Sort = "bID DESC"
@@ -270,7 +273,7 @@ Partial Public Class CustTeltaDex
         '진열 + 판매 + 교환 + 폐기 + 반품 + 기타(특이)
         If IntBamt > 0 Then
             Try
-                Dim conn As New OleDb.OleDbConnection(config.ConnStr)
+                Using conn As New OleDb.OleDbConnection(config.ConnStr)
                 conn.Open()
                 ' All four lookups use the same key; only the first call passes True as its first
                 ' flag.
@@ -279,6 +282,7 @@ Partial Public Class CustTeltaDex
                 cqf(2) = GuraeReadFast(conn, "Order_drNum", IntBamt, False, False).ToString()
                 cqf(3) = GuraeReadFast(conn, "code", IntBamt, False, False).ToString()
                 conn.Close()
+                End Using
 
                 ' The text box shows the bID result, and the label shows code padded through
                 ' ASPACE to 12, then "]" and the bID.
