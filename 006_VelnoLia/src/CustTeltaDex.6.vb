@@ -171,6 +171,7 @@ Partial Public Class CustTeltaDex
                 MsgBox("Save Excel : " & str부서명)
             Catch ex As Exception
                 MsgBox("Save Excel : 실패")
+                Return
             End Try
             If fpCopy.IsExcelFile(str부서명) = False Then
                 MsgBox("[엑셀변환]엑셀파일이 아닙니다!")
@@ -273,6 +274,7 @@ Partial Public Class CustTeltaDex
 
             Catch ex As Exception
                 lb안내.Text = "바로가기 실패!" & ex.Message
+                Exit Sub
             End Try
 
             lb안내.Text = "번호삭제 :: " & fpS.Cells(intRow, mfu.pos("수신전화번호", True, True)).Text
