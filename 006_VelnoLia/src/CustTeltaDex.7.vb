@@ -100,6 +100,8 @@ Partial Public Class CustTeltaDex
         CONN = New Data.OleDb.OleDbConnection(ConnStr)
 
         CONN.Open()
+        Dim oTx As Data.OleDb.OleDbTransaction = Nothing
+        Try
 
         ' The target table name is built from the first two characters of the extracted date, so
         ' each value of that prefix writes to its own table.
@@ -202,6 +204,8 @@ Partial Public Class CustTeltaDex
 
         ' The first row, a kind-3 item line, is inserted only when an item was chosen. The second
         ' row is always inserted.
+        oTx = CONN.BeginTransaction()
+        oCmd.Transaction = oTx
         If n품목코드 > 0 Then oCmd.ExecuteNonQuery()
 
         ' The second row reuses the same parameter set, so zSEQ, zID, zDATE, zCUST and z관리 stay
@@ -222,8 +226,9 @@ Partial Public Class CustTeltaDex
         s쿼리 = " SELECT * FROM 영업일보 WHERE SEQN = ?"
 
         oDa = New Data.OleDb.OleDbDataAdapter(s쿼리, CONN)
+        oDa.SelectCommand.Transaction = oTx
         ' CDec throws if the request-date cell is not numeric. Nothing is inserted at that point,
-        ' but the ledger rows above have already been written.
+        ' and the ledger rows above are not yet committed.
         oDa.SelectCommand.Parameters.Add("zSEQN", OleDb.OleDbType.Decimal).Value = CDec(s의뢰일자)
         ' The command builder generates the UPDATE that oDa.Update uses. This requires the SELECT
         ' to return a key column of 영업일보.
@@ -254,8 +259,13 @@ Partial Public Class CustTeltaDex
                 ctb(fpS, i, sVALS)
             End With
         End If
-        연결정리(CONN)
-        CONN.Close()
+        oTx.Commit()
+        oTx = Nothing
+        Finally
+            If oTx IsNot Nothing Then oTx.Rollback()
+            연결정리(CONN)
+            CONN.Close()
+        End Try
 
         ' After the connection is closed, the new voucher is opened in TIOSHEET for review.
         Dim ts As New TIOSHEET(s날짜, iID)
@@ -388,6 +398,7 @@ Partial Public Class CustTeltaDex
         CONN = New Data.OleDb.OleDbConnection(ConnStr)
 
         CONN.Open()
+        Try
 
 
         ' The voucher search runs in number-only mode for kind 3 on the row's date and shares the
@@ -403,8 +414,11 @@ Partial Public Class CustTeltaDex
         ' The timer is paused while the modal search is open so that its ticks do not run during
         ' the search.
         tm1000ms컨트롤.Stop()
-        전표찾기.ShowDialog()
-        tm1000ms컨트롤.Start()
+        Try
+            전표찾기.ShowDialog()
+        Finally
+            tm1000ms컨트롤.Start()
+        End Try
 
         ' A result of -1 is normalised to 0. Storing 0 unlinks the row and clears its 적요.
         If 전표찾기.mJunNo = -1 Then 전표찾기.mJunNo = 0
@@ -448,8 +462,10 @@ Partial Public Class CustTeltaDex
             End With
         End If
 
-        연결정리(CONN)
-        CONN.Close()
+        Finally
+            연결정리(CONN)
+            CONN.Close()
+        End Try
     End Sub
 
     ''' <summary>
