@@ -32,6 +32,8 @@ Partial Public Class CustTeltaDex
             lb안내.Text &= vbCrLf & "Err=" & ex.Message
             lb안내.ForeColor = Color.Red
             Cursor = Cursors.Arrow
+            MyCommand.Dispose()
+            MyConnection.Close()
             Exit Sub
         End Try
         ' Setting RowCount to zero first clears the previous rows before the grid is resized to
@@ -139,16 +141,21 @@ Partial Public Class CustTeltaDex
         Dim str As String
         ' Each subkey under the Java Runtime Environment key is opened by name to read its
         ' Javahome value.
-        For Each str In Microsoft.Win32.Registry.LocalMachine. _
-        OpenSubKey("SOFTWARE\JavaSoft\Java Runtime Environment").GetSubKeyNames
-            Dim y As String = Microsoft.Win32.Registry.LocalMachine. _
-            OpenSubKey("SOFTWARE\JavaSoft\Java Runtime Environment\" & str).GetValue("Javahome")
+        Dim jre As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine. _
+        OpenSubKey("SOFTWARE\JavaSoft\Java Runtime Environment")
+        If jre IsNot Nothing Then
+        For Each str In jre.GetSubKeyNames
+            Dim sk As Microsoft.Win32.RegistryKey = jre.OpenSubKey(str)
+            Dim y As String = sk.GetValue("Javahome")
+            sk.Close()
             ' Only install paths beginning with D:\J are listed and counted.
             If Strings.Left(y, 4) = "D:\J" Then
                 versions &= y & vbCrLf
                 cnt += 1
             End If
         Next
+        jre.Close()
+        End If
         ' The warning appears only for two or more matches; answering No ends the handler, while
         ' Yes or a single match goes on to launch the tool.
         If cnt > 1 Then
