@@ -343,12 +343,11 @@ Partial Public Class CustTeltaDex
         sw.WriteLine(sc)
         sw.Close()
 
-        cph = New System.Diagnostics.ProcessStartInfo(cpb & "pwedid.exe", " " & cpj & " " & cpk)
+        cph = New System.Diagnostics.ProcessStartInfo(cpb & "pwedid.exe", " """ & cpj & """ """ & cpk & """")
         cph.WorkingDirectory = cpb & "runtime\bin"
         cph.WindowStyle = ProcessWindowStyle.Hidden
 
-        cpi = New Process
-        Process.Start(cph)
+        cpi = Process.Start(cph)
 
         tm결과찾기.Enabled = True
 
