@@ -45,7 +45,7 @@ Public Class CustTeltaDex10
 
         s_data = util.drSPLIT(FEncry.F암호풀기(ss), "|", 4, 1000) : mainServer = s_data(0)
         PASS = s_data(1) : login_ID = s_data(2) : m_id = login_ID
-        PASS = s_data(3)
+        db_Name = s_data(3)
     End Sub
 
     Private Sub Form_closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -311,7 +311,15 @@ Public Class CustTeltaDex10
         Dim 건수 As Integer
         Dim arrField As JsonObject = Nothing
         Dim jsonParser As New JsonTextParser
-        Dim obj As JsonObject = jsonParser.Parse(sResult)
+        Dim obj As JsonObject
+        Try
+            obj = jsonParser.Parse(sResult)
+        Catch ex As Exception
+            lb안내.Text = ""
+            lb안내.ForeColor = Color.Red
+            MsgBox(lb안내.Text)
+            Return False
+        End Try
         Dim sValue As String
         For Each field As JsonObject In CType(obj, JsonObjectCollection)
             Dim fname As String = field.Name
