@@ -41,7 +41,7 @@ Partial Public Class CustTeltaDex
         Dim str설정값 As String = util.cfgRead(en.eaFkVdCf4(300720), "", "")
         str설정값 = util.STRT(str설정값, en.eaFkVdCf4(300736), en.eaFkVdCf4(300750))
 
-        If str설정값.Trim = "" Then MsgBox(en.eaFkVdCf4(300756)) : Me.Close()
+        If str설정값.Trim = "" Then MsgBox(en.eaFkVdCf4(300756)) : Me.Close() : Exit Sub
         Dim arrstr설정 As String()
 
         ' The stored value is decrypted first and only then split, so the separator is looked for
