@@ -176,7 +176,7 @@ alter database [" & EscapeIdentifier(dbName) & "] set recovery full with no_wait
     Private Function GetDetachAttachSql(ByVal dbName As String) As String
         Dim lirdir As String
         lirdir = "exec sp_detach_db N'" & EscapeLiteral(dbName) & "' ; 
-            exec sp_attach_db N'" & EscapeLiteral(dbName) & "'"
+            exec sp_attach_db N'" & EscapeLiteral(dbName) & "', N'C:\dr_db\" & EscapeLiteral(dbName) & "_Data.MDF', N'C:\dr_db\" & EscapeLiteral(dbName) & "_Log.LDF'"
         Return lirdir
     End Function
 
@@ -275,14 +275,14 @@ alter database [" & EscapeIdentifier(dbName) & "] set recovery full with no_wait
             If cn.State = ConnectionState.Closed Then
                 cn.Open()
             End If
-            ExecuteReaderSql = cm.ExecuteReader()
+            ExecuteReaderSql = cm.ExecuteReader(CommandBehavior.CloseConnection)
         Catch ex As Exception
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If
             Throw ex
         Finally
-            If cn.State = ConnectionState.Open Then
+            If ExecuteReaderSql Is Nothing AndAlso cn.State = ConnectionState.Open Then
                 cn.Close()
             End If
         End Try
