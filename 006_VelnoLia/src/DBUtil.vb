@@ -115,7 +115,7 @@ Module DBUtil
                 dDay = CTOD(drSTR(intCount, 4) & "01/01")
                 Do While dDay <= CTOD(drSTR(intCount, 4) & "03/31")
                     cmd.CommandText = "INSERT INTO " & _
-                        "연도" & _
+                        "연도" & drSTR(intCount, 4) & _
                         "(계정인덱스,연도,월계,누계,일자) VALUES (1," & _
                         DTOC4(dDay, False) & "," & dblMonthCount & "," & _
                         REPL(",0", 24) & ")"
@@ -193,6 +193,7 @@ Module DBUtil
             Case "거래처읽기"
                 xGEJONG = False
                 Initial.GEJONG_READ(ParaConn)
+                ParaConn.Close()
                 Exit Sub
         End Select
         ParaConn.Close()
