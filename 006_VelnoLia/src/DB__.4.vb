@@ -89,10 +89,9 @@ Partial Public Class DB등록
         DC등록 = New OleDbCommandBuilder(DA등록)
         DT등록 = New DataTable
         DA등록.Fill(DT등록)
-        ' The whole host customer write, including the new-row branch, happens only when the query
-        ' returns at least one row. With an empty result, nothing is written and no message is
-        ' shown.
-        If DT등록.Rows.Count > 0 Then
+        ' An existing host customer row is edited only when the query returns it. With a
+        ' non-positive 호스트거래처코드, a new row is added even when the result is empty.
+        If DT등록.Rows.Count > 0 OrElse 호스트거래처코드 <= 0 Then
             If 호스트거래처코드 > 0 Then
                 With DT등록.Rows(0)
                     .Item("지원번호") = xJIGWON명
@@ -144,8 +143,8 @@ Partial Public Class DB등록
         '호스팅정보
         If 호스팅코드 > 0 Then
             ' The same update-or-insert pattern as the customer row: a positive 호스팅코드 edits that
-            ' row, otherwise the 코드=0 query is used and a new row is added. Either way, the block
-            ' runs only if the query returns rows.
+            ' row, otherwise the 코드=0 query is used and a new row is added. An edit happens only
+            ' if the query returns rows.
             sql = "select * from 호스팅정보 where 코드 = " & 호스팅코드
         Else
             sql = "select * from 호스팅정보 where 코드=0"
@@ -155,7 +154,7 @@ Partial Public Class DB등록
         DC등록 = New OleDbCommandBuilder(DA등록)
         DT등록 = New DataTable
         DA등록.Fill(DT등록)
-        If DT등록.Rows.Count > 0 Then
+        If DT등록.Rows.Count > 0 OrElse 호스팅코드 <= 0 Then
             If 호스팅코드 > 0 Then
                 With DT등록.Rows(0)
                     .Item("조직업체코드") = p거래처코드
@@ -230,7 +229,7 @@ Partial Public Class DB등록
             tb호스팅PWD.SelectAll()
             Exit Sub
         End If
-        If cb호스팅DB서버.SelectedItem.ToString.Trim = "" Then
+        If cb호스팅DB서버.SelectedItem Is Nothing OrElse cb호스팅DB서버.SelectedItem.ToString.Trim = "" Then
             MsgBox(SR(860))
             cb호스팅DB서버.SelectAll()
             Exit Sub
