@@ -37,11 +37,11 @@ Partial Public Class DB등록
     Dim 이관복원메인파일 As String
 
     ''' <summary>
-    ''' The message and early exit run when IsValidEmail returns True for the trimmed address; only
-    ''' the other outcome goes on to the timestamped command.
+    ''' The message and early exit run when IsValidEmail returns False for the trimmed address; only
+    ''' a valid address goes on to the timestamped command.
     ''' </summary>
     Private Sub 전자우편변환(ByVal a As Object, ByVal b As EventArgs) Handles bt메일전송.Click
-        If Me.IsValidEmail(Me.tbEmail.Text.Trim) Then
+        If Not Me.IsValidEmail(Me.tbEmail.Text.Trim) Then
             MsgBox("전자우편 형식을 정확히 입력하셔야 합니다")
             tbEmail.SelectAll()
             Exit Sub
@@ -130,9 +130,10 @@ Partial Public Class DB등록
             이관온라인대기복원제한제거(cb호스팅DB서버.SelectedItem.ToString, tb호스팅DB이름.Text, lb상태값.Text)
         Catch ex As Exception
             MsgBox("상태 변화 실패" & ex.ToString)
+            Exit Sub
         End Try
-        ' The prefix is added even when the state change threw, because the Catch only shows a
-        ' message.
+        ' The prefix is added only when the state change did not throw, because the Catch exits
+        ' first.
         tb관리코드.Text = "*INACTIVE* - " & tb관리코드.Text
         MsgBox("DB가 차단되었습니다")
         ' Re-querying the status updates lb상태값, which in turn re-toggles the buttons through its
@@ -144,6 +145,7 @@ Partial Public Class DB등록
             이관온라인대기복원제한제거(cb호스팅DB서버.SelectedItem.ToString, tb호스팅DB이름.Text, lb상태값.Text)
         Catch ex As Exception
             MsgBox("상태 변화 실패" & ex.ToString)
+            Exit Sub
         End Try
 
         ' Replace removes every occurrence of the exact prefix, so a code blocked twice
@@ -233,8 +235,11 @@ Partial Public Class DB등록
         계정번호 = cb특수업종웹아이디.Text
         Dim 노하우 As OleDbConnection = New OleDbConnection(config.HostConnStr)
         노하우.Open()
-        B_계정정보(노하우)
-        노하우.Close()
+        Try
+            B_계정정보(노하우)
+        Finally
+            노하우.Close()
+        End Try
     End Sub
 
     Private Sub bt거래처코드변경_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt거래처코드변경.Click
@@ -254,6 +259,7 @@ Partial Public Class DB등록
         strResult = ""
 
         거래처.Open()
+        Try
         ' Each field is read separately from the customer database by code, and the connection
         ' stays open until the index lookup below is done.
         tb관리코드.Text = DBUtil.GuraeReadFast(거래처, "관리코드", intCode, False, False)
@@ -269,7 +275,9 @@ Partial Public Class DB등록
             oIndex = 1
         End If
         tb구분.Text = config.GURARR(oIndex)
-        거래처.Close()
+        Finally
+            거래처.Close()
+        End Try
         ' Customer name and business number are mirrored into the WEBID and hosting boxes so they
         ' can be compared side by side.
         tbWEBID상호.Text = tb거래처상호.Text
