@@ -50,8 +50,8 @@ Partial Public Class DB등록
             Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & 서버 & "/" & 폴더), FtpWebRequest)
             request.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
             request.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
-            Dim responseStream As StreamReader = New StreamReader(response.GetResponseStream())
+            Using response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+            Using responseStream As StreamReader = New StreamReader(response.GetResponseStream())
             Dim line As String = responseStream.ReadLine()
             ' Matching is exact and case-sensitive against each whole line. The loop stops at the
             ' end of the stream or at the first empty line, so names after an empty line are never
@@ -64,6 +64,8 @@ Partial Public Class DB등록
             Loop
             responseStream.Close()
             response.Close()
+            End Using
+            End Using
             Return False
 
         Catch ex As Exception
@@ -89,6 +91,7 @@ Partial Public Class DB등록
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
             MsgBox("파일전송 : " & response.StatusDescription)
+            response.Close()
 
             파일업로드 = True
         Catch ex As Exception
@@ -227,10 +230,12 @@ Partial Public Class DB등록
                 ' which blocks the restore. An exception is reported as the name not existing, and
                 ' the restore also stops.
                 If getSQLDB(cb호스팅DB서버.Text, tb호스팅DB이름.Text) = 0 Then
+                    Me.Cursor = Cursors.Arrow
                     MsgBox("이 DB명으로 된 DB는 이미 존재합니다. [SQL제거] 버튼을 눌러서 이전설치 SQL을 제거하셔야 신규 설치가 가능합니다.")
                     Exit Sub
                 End If
             Catch ex As Exception
+                Me.Cursor = Cursors.Arrow
                 MsgBox("해당 DB명은 존재하지 않습니다. 다른 DB명을 설정하시겠습니까?" & vbCrLf & ex.ToString)
                 Exit Sub
             End Try
@@ -240,10 +245,12 @@ Partial Public Class DB등록
                 ' Uses the same convention as the database check. A return of 0 means the login
                 ' exists and blocks the restore, and an exception also stops it.
                 If getSQLloginname(cb호스팅DB서버.Text, tb호스팅ID.Text) = 0 Then
+                    Me.Cursor = Cursors.Arrow
                     MsgBox("이 로그인 명은 이미 존재합니다. [SQL제거] 버튼을 눌러서 이전설치 SQL을 제거하셔야 신규 설치가 가능합니다.")
                     Exit Sub
                 End If
             Catch ex As Exception
+                Me.Cursor = Cursors.Arrow
                 MsgBox("해당 DB로그인ID 명은 존재하지 않습니다. 다른 ID를 설정하시겠습니까?" & vbCrLf & ex.ToString)
                 Exit Sub
             End Try
@@ -263,10 +270,12 @@ Partial Public Class DB등록
             'DB 존재여부 체크
             Try
                 If getSQLDB(cb호스팅DB서버.Text, tb호스팅DB이름.Text) = 0 Then
+                    Me.Cursor = Cursors.Arrow
                     MsgBox("이 DB명으로 된 DB는 이미 존재합니다. [SQL제거] 버튼을 눌러서 이전설치 SQL을 제거하셔야 신규 설치가 가능합니다.")
                     Exit Sub
                 End If
             Catch ex As Exception
+                Me.Cursor = Cursors.Arrow
                 MsgBox("해당 DB명은 존재하지 않습니다. 다른 DB명을 설정하시겠습니까?" & vbCrLf & ex.ToString)
                 Exit Sub
             End Try
@@ -274,10 +283,12 @@ Partial Public Class DB등록
             'Login 존재여부 체크
             Try
                 If getSQLloginname(cb호스팅DB서버.Text, tb호스팅ID.Text) = 0 Then
+                    Me.Cursor = Cursors.Arrow
                     MsgBox("이 로그인 명은 이미 존재합니다. [SQL제거] 버튼을 눌러서 이전설치 SQL을 제거하셔야 신규 설치가 가능합니다.")
                     Exit Sub
                 End If
             Catch ex As Exception
+                Me.Cursor = Cursors.Arrow
                 MsgBox("해당 DB로그인ID 명은 존재하지 않습니다. 다른 ID를 설정하시겠습니까?" & vbCrLf & ex.ToString)
                 Exit Sub
             End Try
@@ -292,10 +303,10 @@ Partial Public Class DB등록
                 Exit Sub
             End Try
 
-            ' Only the last segment of the label's path is passed on. For example,
-            ' "D:\bak\cust01.bak" gives Name "cust01.bak", which is then used for both the restore
-            ' and the upload.
-            Dim bakFile As New System.IO.FileInfo(lb파일경로.Text)
+            ' Only the name of the downloaded backup file is passed on. For example, folder
+            ' "D:\bak" and database "cust01" give Name "cust01.bak", which is then used for both
+            ' the restore and the upload.
+            Dim bakFile As New System.IO.FileInfo(lb파일경로.Text & "\" & tb호스팅DB이름.Text & ".bak")
             '해당폴더에 백업파일을 이동완료후 BackupSet DBLoad
             Try
                 MASTER_RESTORE(cb호스팅DB서버.SelectedItem.ToString, Me.tb호스팅DB이름.Text.ToString.Trim, Me.tb호스팅ID.Text.ToString.Trim, Me.tb호스팅PWD.Text.ToString.Trim, bakFile.Name, "")
