@@ -164,6 +164,7 @@ Partial Public Class DB등록
 
         dmx = New OleDbConnection(dmq)
         dmx.Open()
+        Try
 
         Dim dt As DataTable
         dt = dmx.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
@@ -194,8 +195,10 @@ Partial Public Class DB등록
             comcm2 = New OleDbCommand(dmi, dmx)
             comcm2.ExecuteNonQuery()
         Next
-        ' Closed here; DB비동기백업 opens dmx again for the inserts.
-        dmx.Close()
+        Finally
+            ' Closed here; DB비동기백업 opens dmx again for the inserts.
+            dmx.Close()
+        End Try
 
     End Sub
     ''' <summary>
@@ -255,12 +258,12 @@ Partial Public Class DB등록
             ' The template's table name is matched in lower case and replaced by the source name.
             cm1.CommandText = util.STRT(tCom, tNewName.ToLower, tOldName)
             cm1.Parameters.Clear()
-            If util.drAT("TIMESTAMP", tDBCreate, False) > 0 Then
-                ' OLE DB binds ? markers by position, so adding TIMESTAMP before the MDBParaAdd
-                ' parameters decides which marker it fills.
-                cm1.Parameters.Add("TIMESTAMP", OleDbType.Double, 7, 0)
-            End If
             DBParaAdd.MDBParaAdd(tNewName, cm1)
+            If util.drAT("TIMESTAMP", tDBCreate, False) > 0 Then
+                ' OLE DB binds ? markers by position, so TIMESTAMP is inserted at the index of the
+                ' marker spliced in above.
+                cm1.Parameters.Insert(util.SUBS(tCom, 1, pos).Split("?"c).Length - 1, New OleDbParameter("@TIMESTAMP", OleDbType.Double, 7, "0"))
+            End If
 
             ' The adapter reads through the live connection string; a read failure closes dmx and
             ' abandons the run before any zip is made.
@@ -275,6 +278,7 @@ Partial Public Class DB등록
             End Try
 
             Me.pbarSUB.Maximum = tTableDS.Rows.Count
+            Try
             For p = 0 To tTableDS.Rows.Count - 1
                 For j = 0 To tTableDS.Columns.Count - 1
                     ' Captions are cut to 13 characters and matched as "@" + name; columns without
@@ -282,12 +286,17 @@ Partial Public Class DB등록
                     ' value.
                     tj = util.drLEFT(tTableDS.Columns(j).Caption, 13)
                     If cm1.Parameters.IndexOf("@" + tj) > -1 Then
-                        cm1.Parameters("@" + tj).Value = tTableDS.Rows(p).Item(tj)
+                        cm1.Parameters("@" + tj).Value = tTableDS.Rows(p).Item(j)
                     End If
                 Next
                 cm1.ExecuteNonQuery()
                 Me.dmo = p + 1
             Next
+            Catch ex As Exception
+                dmx.Close()
+                MsgBox(ex.Message + "[" + tOldName + " 자료를 저장하는 중 오류입니다.]")
+                Exit Sub
+            End Try
             pBar.Value = i + 1
             ' Example: after 2 of 4 steps the label shows TRA of 50.
             lb퍼센트.Text = util.TRA((pBar.Value / pBar.Maximum) * 100, "", "", -1, -1)
@@ -429,6 +438,7 @@ Partial Public Class DB등록
         Dim conn As New OleDbConnection(dmq)
         conn.Open()
         Dim dt As DataTable
+        Try
         dt = DBUtil.F전체테이블(conn)
         ' The table list is read again after these calls so dmm reflects the structure they leave.
         MainUt.DB구조업데이트(conn, "0")
@@ -437,7 +447,9 @@ Partial Public Class DB등록
 
         dt = DBUtil.F전체테이블(conn)
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
         Dim tTableName As String
         Dim tPos As Integer
@@ -513,6 +525,7 @@ Partial Public Class DB등록
         Dim conn As OleDbConnection
         conn = New OleDbConnection(dms)
         conn.Open()
+        Try
 
         Dim dt As DataTable
         dt = conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
@@ -550,7 +563,9 @@ Partial Public Class DB등록
             comcm2.ExecuteNonQuery()
 
         Next
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
 #End Region
