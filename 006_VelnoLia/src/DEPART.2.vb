@@ -340,6 +340,15 @@ Partial Public Class DEPART
         ' a second run while this one is being set up.
         F쓰레드종료(True)
 
+        If WORK = 3 Then
+            ' In mode 3, a failed MISUCHECK for the start month unlocks the form, and no thread is
+            ' started.
+            If MISUCHECK("지점거래현황", MONTHCH2(FROMDATE), Nothing) = False Then
+                F쓰레드종료(False)
+                Exit Sub
+            End If
+        End If
+
         R = New frmPRINT
         ' The new report window is kept in the shared form list, and Timer1_Tick shows it once the
         ' run finishes.
@@ -348,12 +357,6 @@ Partial Public Class DEPART
         Me.Cursor = Cursors.WaitCursor
 
         If WORK = 3 Then
-            ' In mode 3, a failed MISUCHECK for the start month unlocks the form, and no thread is
-            ' started.
-            If MISUCHECK("지점거래현황", MONTHCH2(FROMDATE), Nothing) = False Then
-                F쓰레드종료(False)
-                Exit Sub
-            End If
             차트쓰레드 = New Threading.Thread(AddressOf F스레드지점거래현황)
         Else
             차트쓰레드 = New Threading.Thread(AddressOf F스레드지점)
