@@ -153,7 +153,12 @@ Partial Public Class DEPART
 
         Adapter = New OleDb.OleDbDataAdapter(sSql, cnt)
         Table = New DataTable()
-        Adapter.Fill(Table)
+        Try
+            Adapter.Fill(Table)
+        Catch
+            cnt.Close()
+            Throw
+        End Try
 
         ' Setting RowCount to zero first clears the rows from any earlier run before the new count
         ' is applied.
@@ -218,7 +223,7 @@ Partial Public Class DEPART
 
             ' On each pass the month column is named after cYY(i), and the new rows are appended
             ' to tblDeptMsg.
-            sSql = " SELECT Month" & cYY(i) & "=CONVERT(INT,SUBS(YYYYMM,5,2))" & _
+            sSql = " SELECT Month" & cYY(i) & "=CONVERT(INT,SUBSTRING(YYYYMM,5,2))" & _
                     ",gc=CONVERT(CHAR,CUST)" & _
                     ",wf,w품명코드,w품명GUBN,WH_GB" & _
                     ",G입고금액=CONVERT(decimal,WON)" & _
@@ -332,14 +337,15 @@ Partial Public Class DEPART
         ' TRG, using the format config.xxPICGUM and "@".
         For nDt = 0 To eFP_Renamed.fpS.RowCount - 1
             Subt = v(nDt, eFP_Renamed.pos("비품", True)) _
-                    - v(nDt, eFP_Renamed.pos("비품금액", True)) + v(nDt, eFP_Renamed.pos("비품수량", True)) - v(nDt, eFP_Renamed.pos("판매금액", True))
+                    + v(nDt, eFP_Renamed.pos("유리제품", True)) + v(nDt, eFP_Renamed.pos("붕대", True)) + v(nDt, eFP_Renamed.pos("주사약", True)) _
+                    + v(nDt, eFP_Renamed.pos("봉합제", True)) + v(nDt, eFP_Renamed.pos("기타소모품", True)) + v(nDt, eFP_Renamed.pos("행정용품", True)) + v(nDt, eFP_Renamed.pos("간식", True))
 
-            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("기타소모품", True)).Text = TRG(v(nDt, eFP_Renamed.pos("비품", True)), config.xxPICGUM, "@")
-            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("비품", True)).Text = TRG(v(nDt, eFP_Renamed.pos("유리제품", True)), config.xxPICGUM, "@")
-            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("유리제품", True)).Text = TRG(v(nDt, eFP_Renamed.pos("금액유리", True)), config.xxPICGUM, "@")
-            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("행정용품", True)).Text = TRG(v(nDt, eFP_Renamed.pos("수량유리", True)), config.xxPICGUM, "@")
-            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("봉합제", True)).Text = TRG(Subt, config.xxPICGUM, "@")
-            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("기타소모품", True)).Text = TRG(v(nDt, eFP_Renamed.pos("주사기", True)), config.xxPICGUM, "@")
+            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("비품", True)).Text = TRG(v(nDt, eFP_Renamed.pos("비품", True)), config.xxPICGUM, "@")
+            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("유리제품", True)).Text = TRG(v(nDt, eFP_Renamed.pos("유리제품", True)), config.xxPICGUM, "@")
+            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("붕대", True)).Text = TRG(v(nDt, eFP_Renamed.pos("붕대", True)), config.xxPICGUM, "@")
+            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("주사약", True)).Text = TRG(v(nDt, eFP_Renamed.pos("주사약", True)), config.xxPICGUM, "@")
+            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("봉합제", True)).Text = TRG(v(nDt, eFP_Renamed.pos("봉합제", True)), config.xxPICGUM, "@")
+            eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("합계", True)).Text = TRG(Subt, config.xxPICGUM, "@")
 
             ' The list value at this row's index is converted to Decimal before formatting.
             eFP_Renamed.fpS.Cells(nDt, eFP_Renamed.pos("총소모품계", True)).Text = TRG(CType(r2(nDt), Decimal), config.xxPICGUM, "@")
