@@ -100,7 +100,10 @@ Partial Public Class DEPART
         Dim 이달1일 As Date = util.CTOD(util.YEAR4(util.drLEFT(dzw, 6) & "01")) '이달 1일
         지점전표시작일자 = util.DTOC(이달1일.AddDays(-1), False, 0) '지난달 마지막일
 
-        If Not MainUt.JEGOCHECK(Nothing, Nothing) Then Exit Sub
+        If Not MainUt.JEGOCHECK(Nothing, Nothing) Then
+            Me.Cursor = Cursors.Arrow
+            Exit Sub
+        End If
 
         ' The print form is registered in al독립폼 before it is filled.
         eab = New frmPRINT()
@@ -261,18 +264,18 @@ Partial Public Class DEPART
             If 지점목록(순번) = 0 Then
 
                 eab.fpS.Cells(행번호, eab.pos("품목", True)).Text = "총계"
-                eab.fpS.Cells(행번호, eab.pos("입고", True)).Text = util.TRA(CDec(잔고목록(0)), config.xxPICEA)
+                eab.fpS.Cells(행번호, eab.pos("입고", True)).Text = util.TRA(CDec(입고목록(0)), config.xxPICEA)
                 eab.fpS.Cells(행번호, eab.pos("출고", True)).Text = util.TRA(CDec(출고목록(0)), config.xxPICEA)
-                eab.fpS.Cells(행번호, eab.pos("잔고", True)).Text = util.TRA(CDec(입고목록(0)), config.xxPICEA)
+                eab.fpS.Cells(행번호, eab.pos("잔고", True)).Text = util.TRA(CDec(잔고목록(0)), config.xxPICEA)
 
                 ' The branch column carries the code, 0 for the total row.
                 eab.fpS.Cells(행번호, eab.pos("branch", True)).Text = CStr(0)
             Else
 
                 eab.fpS.Cells(행번호, eab.pos("품목", True)).Text = CStr(DBUtil.GuraeRead("거래처", CInt(지점목록(순번)), False, False))
-                eab.fpS.Cells(행번호, eab.pos("입고", True)).Text = util.TRA(CDec(잔고목록(순번)), config.xxPICEA)
+                eab.fpS.Cells(행번호, eab.pos("입고", True)).Text = util.TRA(CDec(입고목록(순번)), config.xxPICEA)
                 eab.fpS.Cells(행번호, eab.pos("출고", True)).Text = util.TRA(CDec(출고목록(순번)), config.xxPICEA)
-                eab.fpS.Cells(행번호, eab.pos("잔고", True)).Text = util.TRA(CDec(입고목록(순번)), config.xxPICEA)
+                eab.fpS.Cells(행번호, eab.pos("잔고", True)).Text = util.TRA(CDec(잔고목록(순번)), config.xxPICEA)
                 eab.fpS.Cells(행번호, eab.pos("branch", True)).Text = CStr(지점목록(순번))
             End If
         Next
