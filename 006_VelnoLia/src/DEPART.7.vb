@@ -39,7 +39,7 @@ Partial Public Class DEPART : Inherits System.Windows.Forms.Form
         eab.spEXTEND(3, 0) = "GUBUN구분" : eab.spEXTEND(3, 1) = "GUBUN"
 
         Dim dtA5 As New DataTable
-        Dim adoConn As OleDb.OleDbConnection = New OleDbConnection(config.ConnStr)
+        Using adoConn As OleDb.OleDbConnection = New OleDbConnection(config.ConnStr)
         adoConn.Open()
 
         If Not eag = "" Then
@@ -187,6 +187,7 @@ Partial Public Class DEPART : Inherits System.Windows.Forms.Form
         End If
         eab.P합계표시(ck소계.Checked, False, "품종", 0, False, 1, ck소계만출력.Checked)
         dzo = True
+        End Using
     End Sub
 
     Private Sub bt도움말_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt도움말.Click
