@@ -220,13 +220,13 @@ Public Class DERMAL
         al독립폼.Add(New Object() {frm출력, ""})
 
         frm출력.spEXTEND = New String(0, 1) {{"1", ""}}
+        frm출력.Text = STRT(MyBase.Text, "", "")
         If rd매출.Checked = True Then
             frm출력.Text = "거 래 총 괄 표 - [매 출 분]"
         Else
             frm출력.Text = "거 래 총 괄 표 - [매 입 분]"
         End If
 
-        frm출력.Text = STRT(MyBase.Text, "", "")
         frm출력.Title = frm출력.Text
         frm출력.c환경폭디폴트 = "0" & REPL("0", 20)
         frm출력.c환경폰트디폴트 = ASPACE("[10,0,1,9]", 20) & "000000"
@@ -265,6 +265,7 @@ Public Class DERMAL
         '조건에 맞는 거래처 데이타 뽑아 오기
         Dim connSQL As New OleDbConnection(ConnStr)
         connSQL.Open()
+        Try
         Dim cmd As OleDbCommand, dr As OleDbDataReader
         cmd = connSQL.CreateCommand()
 
@@ -320,7 +321,7 @@ Public Class DERMAL
 
         dr.Close()
         cmd.CommandText = "SELECT SUM(AMT00) FROM 거래처"
-        Dim 시점 As Integer = cmd.ExecuteScalar()
+        Dim 시점 As Decimal = NullToNum(cmd.ExecuteScalar())
 
         If tb사원시작범위.Text.Trim = "" AndAlso tb사원끝범위.Text.Trim = "" Then
             frm출력.SubTitle = New String() {YEAR4(m_DATES(0)) & " - " & YEAR4(m_DATES(m_DATES.GetUpperBound(0))), MainUt.P정렬범위(출력거래처명, tb거래처시작범위.Text, tb거래처끝범위.Text, False, False)}
@@ -345,11 +346,11 @@ Public Class DERMAL
                     Case 0
                         frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, " ◇ 실판매액(량)", " ▷ 반품액(량)")
                     Case 1
-                        frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = "    ㆍ입금액(량)"
-                    Case 2
-                        frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, "   ㆍ미수금", "   ㆍ미지급금")
-                    Case 3
                         frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, "  ◇ 반품액(량)", "  ◇ 실판매액(량)")
+                    Case 2
+                        frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = "    ㆍ입금액(량)"
+                    Case 3
+                        frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, "   ㆍ미수금", "   ㆍ미지급금")
                     Case 4
                         frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = "   방문횟수"
                 End Select
@@ -373,11 +374,11 @@ Public Class DERMAL
                 Case 0
                     frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, " ◇ 실판매액(량)", " ▷ 반품액(량)")
                 Case 1
-                    frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = "   ㆍ입금액(량)"
-                Case 2
-                    frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, "   ㆍ미수금", "   ㆍ미지급금")
-                Case 3
                     frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, "  ◇ 반품액(량)", "  ◇ 실판매액(량)")
+                Case 2
+                    frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = "   ㆍ입금액(량)"
+                Case 3
+                    frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = StrIF(rd매출.Checked, "   ㆍ미수금", "   ㆍ미지급금")
                 Case 4
                     frm출력.fpS.Cells(CoMsg, frm출력.pos("수검_내_용", True)).Text = "  방문횟수"
             End Select
@@ -495,7 +496,7 @@ Public Class DERMAL
                             End With
 
                             If dBM >= 0 Then
-                                If nGR = 시점 Then
+                                If nGR = 1 Then
                                     With frm출력.fpS.Cells(row + 방문, frm출력.pos(dYG, True))
                                         .Value += dBM
                                     End With
@@ -522,7 +523,7 @@ Public Class DERMAL
                             End With
 
                             If dBM >= 0 Then
-                                If nGR = 시점 Then
+                                If nGR = 1 Then
                                     With frm출력.fpS.Cells(row + 방문, frm출력.pos(dYG, True))
                                         .Value += dBM
                                     End With
@@ -833,7 +834,7 @@ Public Class DERMAL
             Dim bMerge As Boolean = False
 
             For J As Integer = 0 To frm출력.fpS.RowCount - 1
-                If frm출력.fpS.Cells(J, frm출력.pos("INDEX", True)).Text = "합계" Then
+                If frm출력.fpS.Cells(J, frm출력.pos("가로폭", True)).Text = "합계 *" Then
                     bMerge = True
                 End If
 
@@ -866,7 +867,9 @@ Public Class DERMAL
             End If
         Next
 
-        connSQL.Close()
+        Finally
+            connSQL.Close()
+        End Try
         Me.Cursor = Cursors.Arrow
         dSTOP = True
 
