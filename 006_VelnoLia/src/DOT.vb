@@ -44,8 +44,9 @@ Public Class DOT
     Public FpS As FarPoint.Win.Spread.SheetView
     ''' <summary>
     ''' Writes the sheet into the Access file through one ODBC connection in two Try blocks. Only
-    ''' when both finish does it close the connection, fetch the utility and start it. Any exception
-    ''' shows its message and exits the sub, so the utility is not started.
+    ''' when both finish does it close the connection, fetch the utility and start it. Any exception,
+    ''' other than a failed DROP of 판매테이블 or 판매상품, shows its message and exits the sub, so the
+    ''' utility is not started.
     ''' </summary>
     Private Sub bt인쇄_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt인쇄.Click
         Dim i상품 As Integer, r As Integer
@@ -54,8 +55,13 @@ Public Class DOT
         strConnString = "Driver={Microsoft Access Driver (*.mdb)};DBQ=" & XDIR & ";" _
             & "Uid=Admin;Pwd=" & XDIR & ";"
 
-        cn = New System.Data.Odbc.OdbcConnection(strConnString)
-        cn.Open()
+        Try
+            cn = New System.Data.Odbc.OdbcConnection(strConnString)
+            cn.Open()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
 
         ' One command object serves every statement in this handler. Its text is replaced before
         ' each use.
@@ -76,6 +82,11 @@ Public Class DOT
             myCommand.ExecuteNonQuery()
 
             '###### 판매테이블 ######
+            Try
+                myCommand.CommandText = "DROP TABLE 판매테이블"
+                myCommand.ExecuteNonQuery()
+            Catch
+            End Try
             myCommand.CommandText = "CREATE TABLE 판매테이블 (판매일자 varchar(20) , 판매번호 int, 회사번호 varchar(20) ," _
             & "회사명 varchar(20) , 대표자 varchar(20), 주소 varchar(50), 업태 varchar(20),종목 varchar(20)," _
             & "거래처번호 varchar(20), 거래처명 varchar(20), 거래처전번 varchar(20), m대표자 varchar(20), m주소 varchar(50)," _
@@ -148,15 +159,17 @@ Public Class DOT
                 myCommand.Parameters.Clear()
             Next
         Catch ex As Exception
+            cn.Close()
             MsgBox(ex.Message)
             Exit Sub
         End Try
 
         Try
-            If System.IO.File.Exists(XDIR & "UpEqp.mdb") = True Then
-                myCommand.CommandText = "DROP TABLE dtsInfo"
+            Try
+                myCommand.CommandText = "DROP TABLE 판매상품"
                 myCommand.ExecuteNonQuery()
-            End If
+            Catch
+            End Try
             myCommand.CommandText = "CREATE TABLE 판매상품 (판매일자 varchar(20) , 판매번호 int," _
             & "거래처번호 varchar(20), 품목번호 varchar(20) ," _
             & "품목명 varchar(20), 규격 varchar(20), 수량 long, 공급단가 double, 공급가액 double, 세액 double)"
@@ -189,6 +202,7 @@ Public Class DOT
                 Next
             Next
         Catch ex As Exception
+            cn.Close()
             MsgBox(ex.Message)
             Exit Sub
         End Try
