@@ -51,9 +51,13 @@ Public Class J_예금주매칭
             .spFIELD = New String(,) {{"거래처코드", "", ""}, _
                                       {"", "", ""}, _
                                       {"거래처", "", ""}, _
-                                      {"예금주", "", ""}}
+                                      {"예금주", "", ""}, _
+                                      {"사용업체수", "", ""}, _
+                                      {"최가입", "", ""}}
         End With
         oFunc.fp정의(False, True)
+        col거래처코드 = oFunc.pos("거래처코드", True, True)
+        col거래처 = oFunc.pos("거래처", True, True)
 
         fp.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
 
