@@ -201,6 +201,7 @@ Partial Public Class Desk서비스메신저
                 System.Diagnostics.Process.Start(Q(769412), Q(769440))
             End If
         End If
+        myWeb.Dispose()
 
     End Sub
 
