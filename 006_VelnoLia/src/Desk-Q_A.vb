@@ -473,7 +473,7 @@ Partial Public Class Desk서비스메신저
                     End If
                     ' Rows with the listed reply-number prefixes, a 진행상태 starting with "_", a
                     ' negative Flag or 요청명안 "완료현황" are left out of the count and the sum.
-                    If util.drLEFT(hqv, 6) <> "070-86" AndAlso util.drLEFT(hqv, 5) <> "02-502" AndAlso util.drLEFT(hqv, 3) <> "15-" AndAlso util.drLEFT(hqv, 7) <> "070-854" AndAlso util.drLEFT(hqv, 6) <> "02-903" AndAlso util.drLEFT(hqv, 6) <> "02-881" AndAlso util.drLEFT(hqv, 6) <> "02-882" AndAlso util.drLEFT(hqv, 6) <> "02-782" AndAlso util.drLEFT(hqv, 10) <> "1500-0000" AndAlso util.drLEFT(hqv, 5) <> "02-72" AndAlso util.drLEFT(hqv, 4) <> "0505" AndAlso util.drLEFT(hqt, 1) <> "_" AndAlso hqm >= 0 AndAlso hqy <> "완료현황" Then
+                    If util.drLEFT(hqv, 6) <> "070-86" AndAlso util.drLEFT(hqv, 6) <> "02-502" AndAlso util.drLEFT(hqv, 3) <> "15-" AndAlso util.drLEFT(hqv, 7) <> "070-854" AndAlso util.drLEFT(hqv, 6) <> "02-903" AndAlso util.drLEFT(hqv, 6) <> "02-881" AndAlso util.drLEFT(hqv, 6) <> "02-882" AndAlso util.drLEFT(hqv, 6) <> "02-782" AndAlso util.drLEFT(hqv, 9) <> "1500-0000" AndAlso util.drLEFT(hqv, 5) <> "02-72" AndAlso util.drLEFT(hqv, 4) <> "0505" AndAlso util.drLEFT(hqt, 1) <> "_" AndAlso hqm >= 0 AndAlso hqy <> "완료현황" Then
                         iAnswerToday += 1
                         대기시간sec합계 += ap
                         ' The maximum wait comes only from rows still at 접수완료, measured up to the
