@@ -51,7 +51,9 @@ Partial Public Class Desk전자충전관리
             iSEQ = 커맨드.ExecuteScalar
             If iSEQ = 0 Then
                 ipw = "계산서 번호를 부여하지 못했습니다."
-
+                TRAN.Rollback()
+                커넥션.Close()
+                비씨커넥션.Close()
                 Return False
             End If
 
@@ -59,6 +61,9 @@ Partial Public Class Desk전자충전관리
             ' The message is prefixed so the caller can tell a numbering failure apart from an
             ' insert failure.
             ipw = "번호부여실패:" & ex.Message
+            TRAN.Rollback()
+            커넥션.Close()
+            비씨커넥션.Close()
             Return False
         End Try
 
@@ -265,8 +270,8 @@ Partial Public Class Desk전자충전관리
             커맨드.Parameters("@적요코드").Value = drLEFT(ipn(0) & "외 ", 90)
             커맨드.Parameters("@적요").Value = ""
 
-            커맨드.Parameters("@공급가액").Value = Nothing
-            커맨드.Parameters("@세액").Value = Nothing
+            커맨드.Parameters("@공급가액").Value = DBNull.Value
+            커맨드.Parameters("@세액").Value = DBNull.Value
             커맨드.Parameters("@기타1").Value = ipr
             커맨드.Parameters("@기타2").Value = ips
             커맨드.Parameters("@참조사항").Value = ""
@@ -287,6 +292,7 @@ Partial Public Class Desk전자충전관리
             TRAN.Rollback()
 
             커넥션.Close()
+            비씨커넥션.Close()
             ' Returning here skips the approval update and the log. Nothing in the tax database
             ' remains from this call.
             Return False
