@@ -46,6 +46,7 @@ Partial Public Class DeskASstat
         ' When this check holds, nothing is saved.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(2096) Then Exit Sub
         Dim kk As Integer : Dim n As String = ""
+        If Me.WindowState <> FormWindowState.Normal Then Me.WindowState = FormWindowState.Normal
         n = n & util.drSTR(Me.Height, 4)
         n = n & util.drSTR(Me.Width, 4)
         n = n & util.drSTR(Me.Top, 5)
