@@ -41,7 +41,7 @@ Partial Public Class CHUNGU
     ''' </summary>
     Private Sub ccm(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금월.Click
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계), 6) & "/01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계)))
         Catch ex As Exception
         End Try
@@ -54,7 +54,7 @@ Partial Public Class CHUNGU
     ''' </summary>
     Private Sub ccn(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전월.Click
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1)), 6) & "/01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1)), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value)))
         Catch ex As Exception
         End Try
