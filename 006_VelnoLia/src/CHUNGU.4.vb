@@ -500,7 +500,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                                     .Cells(L, M).Text = MainUt.F자유규격(tmpSTR, tmpSTR2)(1)
                                 End If
                             Case "이미지길이"
-                                calLENGTH = CType(NullToNum(byo(j)("비고")), Integer)
+                                calLENGTH = CType(NullToNum(byo(j)("내비고")), Integer)
                                 .Cells(L, M).Text = MainUt.Ea2Box(calLENGTH, caj, True)
                             Case "이미지"
                                 .Cells(L, M).Text = TRA(ItemRead("작업칼라", (cae)), xxPICPR)
