@@ -177,6 +177,8 @@ Partial Public Class CWeather직원업로드용
             ' raw XML is stored only after a full successful parse.
             cxh = "날씨정보를 가져오지 못했습니다. - " & ex.Message
             Return False
+        Finally
+            webclient.Dispose()
         End Try
         ' The raw downloaded text, not the reloaded body, is written under XML코드.
         WriteXML서버(HostConn, XML코드, xmlstring, True)
