@@ -145,6 +145,8 @@ Partial Public Class CWeather직원업로드용
             ' was appended before the failure, and nothing is saved.
             cxh = "처리중 오류발생" + EX.Message
             Return False
+        Finally
+            clsWeather.Dispose()
         End Try
 
 
