@@ -157,6 +157,8 @@ Partial Public Class CWeather직원업로드용
         Catch J1 As Exception
             cxh = "작업도중 HTML문서 구문분석에서 문제발생 [" & J1.Message
             Return False
+        Finally
+            wc.Dispose()
         End Try
 
         If util.drRIGHT(cwt, 1) = "," Then : cwt = util.drLEFT(cwt, cwt.Length - 1) : End If
