@@ -92,6 +92,8 @@ Partial Public Class CWeather직원업로드용
             cws = c4
         Catch ex As Exception
             cxh = "기상청 자료 오류 발생  : " & ex.Message : Return False
+        Finally
+            cS.Dispose()
         End Try
         ' The raw reply is stored only after a successful parse.
         WriteXML서버(a, bbb, ss, True)
@@ -202,6 +204,8 @@ Partial Public Class CWeather직원업로드용
             cws = c4
         Catch ex As Exception
             cxh = "기상청 자료 오류 발생  : " & ex.Message : Return False
+        Finally
+            cS.Dispose()
         End Try
         ' Only a fresh download is stored. It goes under both the current-hour key and the 06 key,
         ' so later calls on the same day find it under either.
@@ -230,6 +234,8 @@ Partial Public Class CWeather직원업로드용
         Catch ex As Exception
             cxh = "#003.환율 다운로드 오류  : " & ex.Message
             Return False
+        Finally
+            cS.Dispose()
         End Try
 
         ' The page is split on LF first. If that gives fewer than seven pieces, it is split again
