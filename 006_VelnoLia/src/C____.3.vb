@@ -196,12 +196,15 @@ Public Class C본사재고
         ' after both.
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
         conn.Open()
+        Try
 
 
         Call 본사재고조건처리(conn)
         Call new재고전표처리(conn)
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
     ''' <summary>
