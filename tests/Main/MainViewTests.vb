@@ -61,4 +61,23 @@ Public Class MainViewTests
         config.img아이콘배열 = kept
     End Sub
 
+    ''' <summary>
+    ''' MainMdi's schedule start (F초기화_일정) makes a CSchedule and reads the holidays (F기념일(False)). With no holiday
+    ''' file kept for the clock's date, it clears the older kept holiday files in KhCalendar before the download; the
+    ''' program's settings file beside that folder stays.
+    ''' </summary>
+    <Fact>
+    Public Sub 기념일읽기는_지난_기념일파일만_지우고_설정파일은_둔다()
+        ProgramStart.BehindLicenceCheck()
+        Dim settings As String = config.XDIR & "dr200.ini"
+        Dim stale As String = config.XDIR & "KhCalendar\KhOptions.php_2000-01-01.ini"
+        config.ini.SaveIni()
+        IO.Directory.CreateDirectory(config.XDIR & "KhCalendar")
+        IO.File.WriteAllText(stale, "20000101" & vbTab & "지난 기념일")
+        Dim schedule As New CSchedule
+        schedule.F기념일(False)
+        Assert.True(IO.File.Exists(settings))
+        Assert.False(IO.File.Exists(stale))
+    End Sub
+
 End Class
