@@ -45,8 +45,8 @@ Public Class DOT
     ''' <summary>
     ''' Writes the sheet into the Access file through one ODBC connection in two Try blocks. Only
     ''' when both finish does it close the connection, fetch the utility and start it. Any exception,
-    ''' other than a failed DROP of 판매테이블 or 판매상품, shows its message and exits the sub, so the
-    ''' utility is not started.
+    ''' other than a failed DROP of a table it is about to create, shows its message and exits the
+    ''' sub, so the utility is not started.
     ''' </summary>
     Private Sub bt인쇄_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt인쇄.Click
         Dim i상품 As Integer, r As Integer
@@ -67,12 +67,13 @@ Public Class DOT
         ' each use.
         myCommand = cn.CreateCommand()
         Try
-            ' When UpInfo.mdb exists under XDIR, dtsInfo is dropped first, so the CREATE TABLE
-            ' that follows does not meet a table of the same name.
-            If System.IO.File.Exists(XDIR & "UpInfo.mdb") = True Then
+            ' dtsInfo is dropped first, so the CREATE TABLE that follows does not meet a table of
+            ' the same name.
+            Try
                 myCommand.CommandText = "DROP TABLE dtsInfo"
                 myCommand.ExecuteNonQuery()
-            End If
+            Catch
+            End Try
             myCommand.CommandText = "CREATE TABLE dtsInfo (판매일자 varchar(20) , 판매번호 int, 회사번호 varchar(20) ," _
             & "회사명 varchar(20) , 대표자 varchar(20), 주소 varchar(50), 업태 varchar(20),종목 varchar(20)," _
             & "거래처번호 varchar(20), 거래처명 varchar(20), m대표자 varchar(20), m주소 varchar(50)," _
