@@ -70,7 +70,7 @@ Partial Public Class Desk서비스메신저
             ' "1", are drawn in light grey text.
             If util.drLEFT(hqv, 5) = "010-9" Or
                     util.drLEFT(hqv, 4) = "0130" Or
-                    util.drLEFT(hqv, 6) = "0303925" Or
+                    util.drLEFT(hqv, 7) = "0303925" Or
                     util.drLEFT(hqt, 1) = "1" Then
                 fpS.Cells(iRow, hqk.pos("상담결과", True, True)).ForeColor = Color.LightGray
             End If
