@@ -905,7 +905,7 @@ cnEnd:
                                 Case "ksfo03t0"
                                     WORK_NO = CStr(row("WRK_NO"))
                                     상태 = ""
-                                    비고 = CStr(row("REMARK"))
+                                    비고 = NullToStr(row("REMARK"))
                                 Case Else
                                     WORK_NO = ""
                                     상태 = ""
@@ -1046,7 +1046,7 @@ cnEnd:
                         Case "ksfo03t0"
                             WORK_NO = CStr(rowView("WRK_NO"))
                             상태 = ""
-                            비고 = CStr(rowView("REMARK"))
+                            비고 = NullToStr(rowView("REMARK"))
                             상태후 = ""
                         Case Else
                             WORK_NO = ""
