@@ -58,6 +58,30 @@ Public Class ScreenLoadTests
     End Sub
 
     ''' <summary>
+    ''' BelteVex6 stores its options when it closes (a period letter Y/M/D, "A" for a checked 관리코드출력) and shows
+    ''' them again when it opens: a monthly period with the management code ticked comes back monthly and ticked.
+    ''' </summary>
+    <Fact>
+    Public Sub BelteVex6_고른_기간과_관리코드출력을_다시_열어도_보인다()
+        Dim f As BelteVex6 = CType(Open("BelteVex6"), BelteVex6)
+        Dim yearly As Boolean = f.rd연별.Checked, monthly As Boolean = f.rd월별.Checked, daily As Boolean = f.rd일별.Checked
+        Dim code As Boolean = f.ck관리코드출력.Checked
+        f.rd월별.Checked = True
+        f.ck관리코드출력.Checked = True
+        Done(f)
+        f = CType(Open("BelteVex6"), BelteVex6)
+        Try
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.True(f.rd월별.Checked)
+            Assert.True(f.ck관리코드출력.Checked)
+        Finally
+            f.rd연별.Checked = yearly : f.rd월별.Checked = monthly : f.rd일별.Checked = daily
+            f.ck관리코드출력.Checked = code
+            Done(f)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' WOLGE and WOLGEYY list the expense accounts (BIARR) in their 관리비 box. BIARR's entries come from the account
     ''' names in 기장처리계정명칭 (Initial.GEJONG_READ); no code here writes that table (GEJONG_EDIT's SQL is hidden), so
     ''' the test puts in a name for each expense account (231-330, 611-700) and reloads them the way GEJONG_EDIT does.
