@@ -797,6 +797,7 @@ Public Class BALJU_AUTO
                     ' is loaded and saved; lines inserted earlier in this group remain in the
                     ' database.
                     MsgBox(ex.Message & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(87242))
+                    frm.Dispose()
                     Return False
                 End Try
             End If
