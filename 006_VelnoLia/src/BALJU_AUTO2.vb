@@ -452,8 +452,9 @@ Public Class BALJU_AUTO2
 
         Me.Cursor = Cursors.WaitCursor
         Dim cn3 As New System.Data.OleDb.OleDbConnection(config.ConnStr)
-        cn3.Open()
         Dim cnt As Integer = 0
+        Try
+        cn3.Open()
         For i = 0 To fps.RowCount - 1
             Dim amt As Decimal = New Decimal(util.drVAL(fps.Cells(i, fp유틸.pos(ed("91492"), True, True)).Text, True))
             ' Ticked rows with a supply amount of zero or less are skipped without a message, even
@@ -465,8 +466,8 @@ Public Class BALJU_AUTO2
                 ' batch with this row.
                 If 현재거래처 <> 이전거래처 Then
                     If a발주순번.Count > 0 Then
+                        If Not INSERT전표_발주(cn3, a발주순번) Then Exit Sub
                         cnt += 1
-                        INSERT전표_발주(cn3, a발주순번)
                     End If
                     이전거래처 = 현재거래처
                     a발주순번 = New System.Collections.ArrayList
@@ -478,11 +479,13 @@ Public Class BALJU_AUTO2
         Next
         ' The last batch has no following change to trigger it, so it is flushed after the loop.
         If a발주순번.Count > 0 Then
+            If Not INSERT전표_발주(cn3, a발주순번) Then Exit Sub
             cnt += 1
-            INSERT전표_발주(cn3, a발주순번)
         End If
-        cn3.Close()
-        Me.Cursor = Cursors.Arrow
+        Finally
+            cn3.Close()
+            Me.Cursor = Cursors.Arrow
+        End Try
 
 
         MsgBox(ed("91534"), MsgBoxStyle.Information, cnt & ed("91560"))
@@ -490,7 +493,7 @@ Public Class BALJU_AUTO2
 
 
     End Sub
-    Private Sub INSERT전표_발주(ByVal cn As System.Data.OleDb.OleDbConnection, ByVal a발주순번 As System.Collections.ArrayList)
+    Private Function INSERT전표_발주(ByVal cn As System.Data.OleDb.OleDbConnection, ByVal a발주순번 As System.Collections.ArrayList) As Boolean
         Dim c, LOOP1 As Integer
         Dim cs발주 As TIOSHEET = New TIOSHEET
 
@@ -565,11 +568,10 @@ Public Class BALJU_AUTO2
                     cm.ExecuteNonQuery()
                 Catch ex As Exception
                     ' On failure the rows of this slip already inserted remain. The remaining rows
-                    ' and the reload and save below are skipped, and the caller goes on to the
-                    ' next batch.
+                    ' and the reload and save below are skipped, and the caller stops.
                     MsgBox(ex.Message & ed("92398"))
                     cs발주.Dispose()
-                    Exit Sub
+                    Return False
                 End Try
             End If
         Next
@@ -586,8 +588,9 @@ Public Class BALJU_AUTO2
         ' disposes cs발주 before it returns.
         cs발주.Dispose()
         o전표.Dispose()
+        Return True
 
-    End Sub
+    End Function
 
     Private Sub fp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Fp.KeyUp
         Dim mCurrow As Integer = fps.ActiveRowIndex
