@@ -227,7 +227,7 @@ Module BarCodeFunctions
 
             ' EncodedValue is read only after Encode has run on this same instance, which is why
             ' the call order matters.
-            bc1.Encode(BarcodeLib.TYPE.CODE128, str128Code.Trim)
+            bc1.Encode(BarcodeLib.TYPE.CODE128, str128Code.Trim).Dispose()
 
             Dim myBarCodeClass As C바코드128 = New C바코드128
             myBarCodeClass.Print바코드128인코드(bc1.EncodedValue, str128Code.Trim, e, X1, Y1, Xw, Yh, is코드인쇄, FontForText)
@@ -421,7 +421,7 @@ Module BarCodeFunctions
             objStringFormat.Alignment = StringAlignment.Center
             objStringFormat.FormatFlags = StringFormatFlags.NoWrap
 
-            e.DrawString(strEANCode, FontForText, New System.Drawing.SolidBrush(System.Drawing.Color.Black), rf, objStringFormat)
+            e.DrawString(strEANCode, FontForText, System.Drawing.Brushes.Black, rf, objStringFormat)
         End If
     End Sub
 
@@ -505,7 +505,7 @@ Module BarCodeFunctions
             objStringFormat.FormatFlags = StringFormatFlags.NoWrap
 
             ' The printed text includes the asterisks added above.
-            e.DrawString(Input, FontForText, New System.Drawing.SolidBrush(System.Drawing.Color.Black), rf, objStringFormat)
+            e.DrawString(Input, FontForText, System.Drawing.Brushes.Black, rf, objStringFormat)
         End If
 
     End Sub
