@@ -490,6 +490,7 @@ cb바코드1_정렬3.SelectedIndexChanged, cb바코드1_정렬4.SelectedIndexCha
     Private Sub btcode39테스트_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btcode39테스트.Click
         Dim f As New Test_Bar129
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     ''' <summary>

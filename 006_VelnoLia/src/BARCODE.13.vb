@@ -363,6 +363,7 @@ Partial Public Class BARCODE
             Call asu()
 
         End If
+        frm.Dispose()
 
     End Sub
 

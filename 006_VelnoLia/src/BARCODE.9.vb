@@ -233,6 +233,7 @@ Partial Public Class BARCODE
         Else
             frm.ShowDialog()
         End If
+        frm.Dispose()
     End Sub
 
 #End Region
