@@ -18,6 +18,7 @@ Partial Public Class BARCODE
         Dim Conn As New OleDbConnection(config.ConnStr)
         ' One connection serves every ItemReadFast and ato call for all items.
         Conn.Open()
+        Try
 
         For i = 0 To al출력사항외부제작.Count - 1
 
@@ -68,7 +69,9 @@ Partial Public Class BARCODE
             Next
         Next
 
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
         ' atl and atm call qty변동 once the grid is filled. atn does not.
         qty변동()
@@ -89,6 +92,7 @@ Partial Public Class BARCODE
         '컨넥션생성후 오픈
         Dim Conn As New OleDbConnection(config.ConnStr)
         Conn.Open()
+        Try
 
         For i = 0 To al출력사항외부제작.Count - 1
 
@@ -168,7 +172,9 @@ Partial Public Class BARCODE
             Next
         Next
 
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
         qty변동()
 
@@ -184,6 +190,7 @@ Partial Public Class BARCODE
         '컨넥션생성후 오픈
         Dim Conn As New OleDbConnection(config.ConnStr)
         Conn.Open()
+        Try
 
         Dim i, Temprowindex As Integer
 
@@ -195,7 +202,9 @@ Partial Public Class BARCODE
 
         Next
 
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
     End Sub
 
