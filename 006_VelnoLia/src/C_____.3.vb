@@ -308,6 +308,9 @@ Partial Public Class C카드단말기
                 End If
 1:
                 StrTmp = dch()
+            Else
+                KiccDLL.epDisConnect()
+                Return pCardResult
             End If
         End If
 
