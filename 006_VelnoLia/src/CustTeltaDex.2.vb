@@ -454,16 +454,14 @@ Partial Public Class CustTeltaDex
             ' cpb is joined directly to the file and folder names, so it must end with a path
             ' separator. The helper receives the mode word "OCDSS" followed by the request path
             ' and the answer path.
-            cph = New ProcessStartInfo(cpb + "TeltaDex4.EXE", "OCDSS " + cpj + " " + cpk)
+            cph = New ProcessStartInfo(cpb + "TeltaDex4.EXE", "OCDSS """ + cpj + """ """ + cpk + """")
             cph.WorkingDirectory = cpb + "BIN"
             cph.WindowStyle = ProcessWindowStyle.Hidden
 
             '-5.실행
-            cpi = New Process
-
             ' The process is started without waiting for it to finish; tm결과찾기 is enabled
             ' afterwards and the method returns at once.
-            Process.Start(cph)
+            cpi = Process.Start(cph)
 
             tm결과찾기.Enabled = True
 
