@@ -297,7 +297,7 @@ Public Class CustTeltaDex10
                     lb예금주.Text = CType(field, JsonStringValue).Value
                     lb안내.Text = "" + lb예금주.Text
                     lb안내.ForeColor = Color.Blue
-                    Return False
+                    Return True
                 End If
             Next
         Catch ex As Exception
