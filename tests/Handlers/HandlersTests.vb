@@ -233,4 +233,32 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The transfer helper's answer that is not JSON (an error text in its answer file) is handled on the
+    ''' result timer's tick: the timer stops and the guide turns red, instead of the parser's exception
+    ''' escaping the tick.
+    ''' </summary>
+    <Fact>
+    Public Sub CustTeltaDex10_JSON이_아닌_이체결과는_틱이_받는다()
+        Dim f As New CustTeltaDex10
+        Dim answer As String = IO.Path.GetTempFileName()
+        Try
+            IO.File.WriteAllText(answer, "ERROR 접속실패")
+            ' What the transfer request leaves while its helper runs: the mode, the request and answer
+            ' files, the start time and the started process.
+            SetField(f, "lm시디모드", "이체등록완료")
+            SetField(f, "CdFile", answer & ".in")
+            SetField(f, "ImageName", answer)
+            SetField(f, "lmRDate", Now)
+            SetField(f, "EXEOrc", New Process)
+            f.tm결과찾기.Enabled = True
+            Raise(f.tm결과찾기, "OnTick", EventArgs.Empty)
+            Assert.False(f.tm결과찾기.Enabled)
+            Assert.Equal(Color.Red, f.lb안내.ForeColor)
+        Finally
+            f.Dispose()
+            IO.File.Delete(answer)
+        End Try
+    End Sub
+
 End Class
