@@ -449,7 +449,7 @@ Public Class fmAskPrtRecieptWin
         fntLarge = New Font(TWD(1041760), 18, GraphicsUnit.World)
     End Sub
     pRIVATE Sub _PDoc_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles _PDoc.EndPrint
-        If System.IO.File.Exists(PrtFile) = False Then
+        If System.IO.File.Exists(PrtFile) Then
             System.IO.File.Delete(PrtFile)
         End If
         ' Fonts are recreated in every BeginPrint, so disposing them here does not affect a later
