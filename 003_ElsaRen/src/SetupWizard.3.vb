@@ -671,6 +671,7 @@ Partial Public Class SetupWizard
                 If F프로그램압축풀기() = False Then
                     Me.WizardControl1.SelectedPageIndex = 9
                     e.Handled = True
+                    Me.Cursor = Windows.Forms.Cursors.Arrow
                     Exit Sub
                 End If
 
