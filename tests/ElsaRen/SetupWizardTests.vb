@@ -137,6 +137,38 @@ Public Class SetupWizardTests
     End Sub
 
     ''' <summary>
+    ''' Back returns along the pages the user came by: Next on the demo page without an edition keeps the user there
+    ''' (the wizard says so), and Back then leads to page 1; the key-lock page, reached by its link on page 2, leads back
+    ''' to page 1 and from there to the start page.
+    ''' </summary>
+    <Fact>
+    Public Sub 뒤로는_지나온_쪽으로_돌아간다()
+        마법사로(
+            Sub(w, btNext)
+                Dim btBack As Button = w.WizardControl1.Controls.OfType(Of Button).First(Function(b) b.Text = w.WizardControl1.PreviousText)
+                w.btnDemo.PerformClick()
+                w.rd동의함.Checked = True
+                btNext.PerformClick()
+                Assert.Equal(5, w.WizardControl1.SelectedPageIndex)
+                btNext.PerformClick()
+                Assert.Equal(5, w.WizardControl1.SelectedPageIndex)
+                Assert.Equal("경영박사 설치 프로그램: 선택해주세요.", 메시지.Single)
+                btBack.PerformClick()
+                Assert.Equal(1, w.WizardControl1.SelectedPageIndex)
+                btBack.PerformClick()
+                Assert.Equal(0, w.WizardControl1.SelectedPageIndex)
+
+                제품번호쪽으로(w, btNext)
+                w.llb키락전환.GetType.GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.llb키락전환, New Object() {New LinkLabelLinkClickedEventArgs(w.llb키락전환.Links(0))})
+                Assert.Equal(4, w.WizardControl1.SelectedPageIndex)
+                btBack.PerformClick()
+                Assert.Equal(1, w.WizardControl1.SelectedPageIndex)
+                btBack.PerformClick()
+                Assert.Equal(0, w.WizardControl1.SelectedPageIndex)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' With the full install chosen and the terms accepted, Next probes lock slots 7 to 9; no slot
     ''' answers, so the wizard goes on to page 2, where the product number is typed in.
     ''' </summary>
