@@ -744,20 +744,11 @@ Public Class C이미지거래표
 			add세로2 = 4
 		End If
 
-		' Line N reads columns 품명N to 금액N, with N formed by util.PSTR. A name of "-" blanks
-		' the whole line.
 		For i행 = 1 To svlineCNT
 			레이어줄수 = 10 + i행 + add세로
 
 			py = F세로위치(레이어줄수) + add세로2 - 2
-			str품명 = svSheet.Cells(nowRow, fDB.pos("품명" & util.PSTR(i행), True, True)).Text
-			str규격 = svSheet.Cells(nowRow, fDB.pos("규격" & util.PSTR(i행), True, True)).Text
-			str수량 = svSheet.Cells(nowRow, fDB.pos("수량" & util.PSTR(i행), True, True)).Text
-			str단가 = svSheet.Cells(nowRow, fDB.pos("단가" & util.PSTR(i행), True, True)).Text
-			str금액 = svSheet.Cells(nowRow, fDB.pos("금액" & util.PSTR(i행), True, True)).Text
-			If str품명.Trim = "-" Then
-				str품명 = "" : str규격 = "" : str수량 = "" : str단가 = "" : str금액 = ""
-			End If
+			F품목줄읽기(nowRow, i행, str품명, str규격, str수량, str단가, str금액)
 			If n개별환경 = 1 Then
 				왼쪽출력(gp, str품명, PFONT1, bColor, x1item, py, MM변환(300), y간격)
 			Else
@@ -824,14 +815,7 @@ Public Class C이미지거래표
 		If config.cfgKSINIT >= 1 Then
 			For i추가 = 0 To al품목.Count - 1
 				i행 = n품목줄수 - (al품목.Count - 1 - i추가)
-				str품명 = svSheet.Cells(nowRow, fDB.pos("품명" & util.PSTR(i행), True, True)).Text
-				str규격 = svSheet.Cells(nowRow, fDB.pos("규격" & util.PSTR(i행), True, True)).Text
-				str수량 = svSheet.Cells(nowRow, fDB.pos("수량" & util.PSTR(i행), True, True)).Text
-				str단가 = svSheet.Cells(nowRow, fDB.pos("단가" & util.PSTR(i행), True, True)).Text
-				str금액 = svSheet.Cells(nowRow, fDB.pos("금액" & util.PSTR(i행), True, True)).Text
-				If str품명.Trim = "-" Then
-					str품명 = "" : str규격 = "" : str수량 = "" : str단가 = "" : str금액 = ""
-				End If
+				F품목줄읽기(nowRow, i행, str품명, str규격, str수량, str단가, str금액)
 				If i행 > svlineCNT OrElse (str품명 & str규격 & str수량 & str단가 & str금액).Trim = "" Then
 					왼쪽출력(gp, al품목(i추가), PFONT1, bColor, x1item, F세로위치(10 + i행 + add세로) + add세로2, MM변환(92), y간격)
 				End If
@@ -886,6 +870,19 @@ Public Class C이미지거래표
 #End Region
 
 #Region "거래명세서 인쇄 공용"
+	' Line N reads columns 품명N to 금액N, with N formed by util.PSTR. A name of "-" blanks
+	' the whole line.
+	Private Sub F품목줄읽기(ByVal nowRow As Integer, ByVal i행 As Integer, ByRef str품명 As String, ByRef str규격 As String, ByRef str수량 As String, ByRef str단가 As String, ByRef str금액 As String)
+		str품명 = svSheet.Cells(nowRow, fDB.pos("품명" & util.PSTR(i행), True, True)).Text
+		str규격 = svSheet.Cells(nowRow, fDB.pos("규격" & util.PSTR(i행), True, True)).Text
+		str수량 = svSheet.Cells(nowRow, fDB.pos("수량" & util.PSTR(i행), True, True)).Text
+		str단가 = svSheet.Cells(nowRow, fDB.pos("단가" & util.PSTR(i행), True, True)).Text
+		str금액 = svSheet.Cells(nowRow, fDB.pos("금액" & util.PSTR(i행), True, True)).Text
+		If str품명.Trim = "-" Then
+			str품명 = "" : str규격 = "" : str수량 = "" : str단가 = "" : str금액 = ""
+		End If
+	End Sub
+
 	Private Function F세로위치(ByVal a As Integer) As Object
 		' Gives the top of row a in 1/100 inch, with row 1 at y기본. At 4.14 mm spacing, row 3
 		' is 78.7 + 2 × 16.3 ≈ 111.3.
