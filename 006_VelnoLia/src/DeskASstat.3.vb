@@ -14,6 +14,9 @@ Imports System.Data.OleDb
 Partial Public Class DeskASstat
     Inherits System.Windows.Forms.Form
 
+    Private 과거조회일자 As String
+    Private 상담조회일자 As String
+
     ''' <summary>
     ''' Fills the per-staff grid for the day chosen in dt1. When a is True it first shows record
     ''' counts from the source and sync servers. It then seeds one row per staff member plus a
@@ -124,11 +127,12 @@ Partial Public Class DeskASstat
             dt = New DataTable
             da.Fill(dt)
             If dt.Rows.Count > 0 Then
-                ' 최종월 keeps the highest value seen across calls. The grouped query and 과거데이터 rerun
-                ' only when a larger value appears; otherwise the loop below replays dt과거 from the
-                ' earlier call.
-                If dt.Rows(0).Item(0) > 최종월 Then '최신년월 변경점..
+                ' 최종월 holds the value from the last rerun. The grouped query and 과거데이터 rerun
+                ' when a larger value appears or the chosen date changes; otherwise the loop below
+                ' replays dt과거 from the earlier call.
+                If dt.Rows(0).Item(0) > 최종월 OrElse 기준일자 <> 과거조회일자 Then '최신년월 변경점..
                     최종월 = dt.Rows(0).Item(0)
+                    과거조회일자 = 기준일자
                     과거테이블 = "TA_" + drLEFT(기준일자, 2) + "LST"
                     ' Groups the table named from drLEFT(기준일자, 2) by VISG002_주체, summing each
                     ' measure up to the chosen date.
@@ -193,8 +197,9 @@ Partial Public Class DeskASstat
         End Try
 
         Try
-            ' Gets the negated sum of VISG000_계약 for the chosen date. Like 최종월, 최종계약 keeps its
-            ' highest value, so the three follow-up queries rerun only when it grows.
+            ' Gets the negated sum of VISG000_계약 for the chosen date. Like 최종월, 최종계약 holds the
+            ' value from the last rerun, and the three follow-up queries rerun when it grows or the
+            ' chosen date changes.
             Dim sqlText As String = _
             "SELECT " & _
             "SUM(VISG000_계약) * -1 FROM TA_000JGM WHERE VISG000_날짜 ='" & DTOC4(dt1.Value, False) & "'"
@@ -202,8 +207,9 @@ Partial Public Class DeskASstat
             Dim dt As DataTable
             dt = QryHome(sqlText, True)
             If dt.Rows.Count > 0 Then
-                If dt.Rows(0)(0) > 최종계약 Then '최신년월 변경점..
+                If dt.Rows(0)(0) > 최종계약 OrElse DTOC4(dt1.Value, False) <> 상담조회일자 Then '최신년월 변경점..
                     최종계약 = dt.Rows(0)(0)
+                    상담조회일자 = DTOC4(dt1.Value, False)
                     sqlText = "SELECT VISG000_건수 FROM TA_000JGM"
                     dt = QryHome(sqlText, True)
                     ' The first VISG000_건수 value is shown as the average processing time text.

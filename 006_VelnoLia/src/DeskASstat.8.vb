@@ -6,8 +6,8 @@ Partial Public Class DeskASstat
     ''' <summary>
     ''' The chosen day as DTOC text, the local database the per-staff tables are read from, and
     ''' what the last run read: the latest month and contract sum seen, the past table's name and
-    ''' rows, and the consultation records. The month and sum only grow, so a re-run reuses the
-    ''' rows it already has until a newer month or a larger sum shows up.
+    ''' rows, and the consultation records. A re-run for the same day reuses the rows it already
+    ''' has until a newer month or a larger sum shows up; another day reads them again.
     ''' </summary>
     Dim 기준일자 As String = ""
     Dim cnLocal As New OleDbConnection(config.ConnStr)
