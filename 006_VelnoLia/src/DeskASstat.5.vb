@@ -55,6 +55,7 @@ Partial Public Class DeskASstat
         Dim da As OleDb.OleDbDataAdapter
         Dim dt, dt1 As DataTable
         conn = New OleDb.OleDbConnection(HostConnStr)
+        Try
         conn.Open()
 
         ' Matches ReceiptDate by prefix against the first five characters of emc's DTOC text; rows
@@ -297,7 +298,10 @@ Partial Public Class DeskASstat
         Next
 
 
-        Cursor = Cursors.Arrow
+        Finally
+            conn.Close()
+            Cursor = Cursors.Arrow
+        End Try
     End Sub
 
 
