@@ -30,8 +30,9 @@ Private Sub bt싱크오류체크_Click(ByVal eventSender As System.Object, ByVal
 	conn원장 = New System.Data.OleDb.OleDbConnection(config.HostTax싱크ConnStr복사)
 	
 	Dim sql1본사val As String
-	sql1본사val = "SELECT bigo,TblName,val FROM tbl기본값 WHERE bigo='싱크시작번호' or bigo='싱크마지막레코드'"
+	sql1본사val = "SELECT bigo,TblName,val FROM tbl기본값 WHERE (bigo='싱크시작번호' or bigo='싱크마지막레코드')"
 	conn원장.Open()
+	Try
 	Dim sql1val As String = sql1본사val & " AND tblname='시작번호'"
 	duda0 = New OleDbDataAdapter(sql1val, conn원장)
 	Dim rs원장 As New DataTable
@@ -39,11 +40,14 @@ Private Sub bt싱크오류체크_Click(ByVal eventSender As System.Object, ByVal
 	' mx is the val of the first returned row, and the next query keeps TaxPgID values up to and
 	' including it.
 	Dim mx As Integer = rs원장.Rows(0)!val
-	Dim sql2 As String = sql1본사val & " AND TaxPgID<=" & mx & " ORDER BY TaxPgID"
+	Dim sql2 As String = "SELECT * FROM 싱크DB1 WHERE TaxPgID<=" & mx & " ORDER BY TaxPgID"
 	duda0 = New OleDbDataAdapter(sql2, conn)
 	
 	Dim rs As New DataTable
 	duda0.Fill(rs)
+	duda0 = New OleDbDataAdapter(sql2, conn원장)
+	rs원장 = New DataTable
+	duda0.Fill(rs원장)
 	Dim i As Integer
 	For i = 0 To rs.Rows.Count - 1
 		If rs.Rows(i)!TaxPgID <> rs원장.Rows(i)!SyncNum Then
@@ -61,8 +65,12 @@ Private Sub bt싱크오류체크_Click(ByVal eventSender As System.Object, ByVal
 	Next i
 	
 	'본사의 마지막 쿼리
+	If rs.Rows.Count = 0 Then
+		Me.Cursor = System.Windows.Forms.Cursors.Arrow
+		Exit Sub
+	End If
 	sql2 = "SELECT * FROM 싱크DB1 WHERE TaxPgID=" & rs.Rows(rs.Rows.Count - 1)!TaxPgID
-	' The TaxPgID comes from the last row of rs, so rs must hold at least one row to reach this
+	' The TaxPgID comes from the last row of rs, which holds at least one row at this
 	' point.
 	duda0 = New OleDbDataAdapter(sql2, conn원장)
 	rs원장 = New DataTable
@@ -72,6 +80,9 @@ Private Sub bt싱크오류체크_Click(ByVal eventSender As System.Object, ByVal
 	Me.Cursor = System.Windows.Forms.Cursors.Arrow
 	' The Val of the fetched row is reshaped by vb모두맞을시처리문자열 before it is shown.
 	MsgBox(vb모두맞을시처리문자열(rs원장.Rows(0)!Val) & "번까지 싱크가 맞습니다.", MsgBoxStyle.Information, "과거구매처리및 입력오류 체크")
+	Finally
+		conn원장.Close()
+	End Try
 
 End Sub
 	''' <summary>
@@ -105,7 +116,8 @@ End Sub
 		rs원장 = New DataTable
 		duda0.Fill(rs원장)
 
-		' Both tables must contain a row 0 for the comparison below.
+		' rs원장 must contain a row 0; an empty rs본사 is compared as one blank row.
+		If rs본사.Rows.Count = 0 Then rs본사.Rows.Add(rs본사.NewRow())
 		colCnt = rs원장.Columns.Count - 1
 		For j = 0 To colCnt
 			Col0 = rs원장.Columns(j).ColumnName
