@@ -225,13 +225,16 @@ Partial Public Class DeskAspPermit
 
             ' Dates are compared as strings, which orders correctly only when both sides share one
             ' fixed-width, year-first format. Case order matters: "2999-12-31" and empty are shown
-            ' as 무한 before any comparison, then past dates as 만료.
+            ' as 무한 before any comparison, then "1753-01-01" is greyed, then past dates as 만료.
             Select Case str접속제한만기일
                 Case Is = "2999-12-31", ""
                     FpS.Cells(i, pos("상태")).Text = "무한"
                     FpS.Cells(i, pos("상태")).ForeColor = Color.White
                     FpS.Cells(i, pos("상태")).BackColor = Color.Green
                     FpS.Cells(i, 0, i, pos("접속제한만기일")).ForeColor = Color.Green
+
+                Case Is = "1753-01-01"
+                    FpS.Cells(i, 0, i, pos("접속제한만기일")).ForeColor = Color.Gray
 
                 Case Is < util.DTOC4(config.x서버시계)
                     FpS.Cells(i, pos("상태")).Text = "만료"
@@ -246,9 +249,6 @@ Partial Public Class DeskAspPermit
                     FpS.Cells(i, pos("상태")).ForeColor = Color.White
                     FpS.Cells(i, pos("상태")).BackColor = Color.Blue
                     FpS.Cells(i, 0, i, pos("접속제한만기일")).ForeColor = Color.Blue
-
-                Case Is = "1753-01-01"
-                    FpS.Cells(i, 0, i, pos("접속제한만기일")).ForeColor = Color.Gray
             End Select
 
             FpS.Cells(i, pos("디비수정일")).Text = util.NullToStr(dr.Item("디비수정일"))
@@ -267,9 +267,11 @@ Partial Public Class DeskAspPermit
             FpS.Cells(i, pos("메뉴구성")).Text = util.NullToStr(dr.Item("메뉴구성"))
             FpS.Cells(i, pos("사용허가")).Text = util.NullToStr(dr.Item("사용허가"))
             FpS.Cells(i, pos("계약종료")).Text = util.NullToStr(dr.Item("계약종료"))
+            FpS.Cells(i, pos("phoneNO")).Text = util.NullToStr(dr.Item("phoneNO"))
             tmpC = FpS.Cells(i, pos("phoneNO")).Text
-            ' A six-character prefix is swapped for a one-letter code followed by util.SUBS of the
-            ' text from position 7. Rows with other prefixes leave edu_phoneNO unchanged.
+            ' A six-character prefix, or the four-character "zin_" prefix, is swapped for a one-letter
+            ' code followed by the text after the prefix (util.SUBS from position 7, or 5 for "zin_").
+            ' Rows with other prefixes leave edu_phoneNO unchanged.
             Select Case util.drLEFT(tmpC, 6)
                 Case Is = "byzin_"
                     FpS.Cells(i, pos("edu_phoneNO")).Text = "Z" + util.SUBS(tmpC, 7)
@@ -279,10 +281,12 @@ Partial Public Class DeskAspPermit
                     FpS.Cells(i, pos("edu_phoneNO")).Text = "T" + util.SUBS(tmpC, 7)
                 Case Is = "sjzin_"
                     FpS.Cells(i, pos("edu_phoneNO")).Text = "W" + util.SUBS(tmpC, 7)
-                Case Is = "zin_"
-                    FpS.Cells(i, pos("edu_phoneNO")).Text = "A" + util.SUBS(tmpC, 7)
                 Case Is = "dzzin_"
                     FpS.Cells(i, pos("edu_phoneNO")).Text = "D" + util.SUBS(tmpC, 7)
+                Case Else
+                    If util.drLEFT(tmpC, 4) = "zin_" Then
+                        FpS.Cells(i, pos("edu_phoneNO")).Text = "A" + util.SUBS(tmpC, 5)
+                    End If
             End Select
 
             FpS.Cells(i, pos("version")).Text = util.NullToStr(dr.Item("version"))
