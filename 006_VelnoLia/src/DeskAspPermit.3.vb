@@ -163,7 +163,7 @@ Partial Public Class DeskAspPermit
 
     Private Sub EnterCellHandler(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles Fp.EnterCell, Fp세부.EnterCell
 
-        Fp.EditMode = True
+        CType(sender, FarPoint.Win.Spread.FpSpread).EditMode = True
 
     End Sub
     ''' <summary>
@@ -226,7 +226,7 @@ Partial Public Class DeskAspPermit
 
                     myRow = myDataSet.Rows(0)
 
-                    myRow("접수일시") = FpS.Cells(R, fp_1.pos("접수", True, True)).Text
+                    myRow("접수일시") = FpS.Cells(R, fp_1.pos("접수일시", True, True)).Text
                     myRow("보류시간") = FpS.Cells(R, fp_1.pos("시간", True, True)).Text
                     myRow("지시내용") = FpS.Cells(R, fp_1.pos("출동지시", True, True)).Text
                     myRow("보류내용") = FpS.Cells(R, fp_1.pos("출동차량", True, True)).Text
@@ -276,9 +276,9 @@ Partial Public Class DeskAspPermit
 
                     myRow("Inwon") = FpS세부.Cells(R, fp세부_1.pos("인원", True, True)).Text
 
-                    myRow("차량번호") = FpS세부.Cells(R, fp_1.pos("차량번호", True, True)).Text
-                    If FpS.Cells(R, fp_1.pos("상태", True, True)).Text.Trim <> "" Then
-                        myRow("상태") = FpS세부.Cells(R, fp_1.pos("상태", True, True)).Text
+                    myRow("차량번호") = FpS세부.Cells(R, fp세부_1.pos("차량번호", True, True)).Text
+                    If FpS세부.Cells(R, fp세부_1.pos("상태", True, True)).Text.Trim <> "" Then
+                        myRow("상태") = FpS세부.Cells(R, fp세부_1.pos("상태", True, True)).Text
                     End If
 
                     myRow("입력") = config.xJIGWON명 & " " & Format(config.x가상시계, "yyyy-MM-dd HH:mm:ss")
