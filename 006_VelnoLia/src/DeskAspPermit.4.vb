@@ -88,7 +88,7 @@ Partial Public Class DeskAspPermit
                 End If
 
                 '2005.12.13
-                If DTOC4(CDate(.Item("등록일")), False) > "" Then
+                If Not IsDBNull(.Item("등록일")) AndAlso DTOC4(CDate(.Item("등록일")), False) > "" Then
                     FpS세부.Cells(i, ehz.pos("등록일", True, True)).Text = _
                 StrIF(IsDBNull(.Item("등록일")), "", Format(.Item("등록일"), "yyyy-MM-dd HH:mm"))
 
@@ -153,14 +153,14 @@ Partial Public Class DeskAspPermit
                 ' the raw field.
                 Dim 전화 As String = FpS세부.Cells(i, ehz.pos("전화번호1", True, True)).Text
 
-                ' The first six characters of the phone text select a room label, which is joined
+                ' The first six or seven characters of the phone text select a room label, which is joined
                 ' to the SUBS result taken from position 7; for example "031-901-2345" starts with
                 ' "031-90" and takes the 일파카 branch, while a number matching no case leaves 방
                 ' empty.
-                Select Case drLEFT(전화, 6)
-                    Case "031-90"
+                Select Case drLEFT(전화, 7)
+                    Case "031-90" & Mid(전화, 7, 1)
                         FpS세부.Cells(i, ehz.pos("방", True, True)).Text = "일파카" & SUBS(전화, 7, 10000000)
-                    Case "031-91"
+                    Case "031-91" & Mid(전화, 7, 1)
                         FpS세부.Cells(i, ehz.pos("방", True, True)).Text = "소개파카" & SUBS(전화, 7, 10000000)
                     Case "02-9841"
                         FpS세부.Cells(i, ehz.pos("방", True, True)).Text = "강남파카" & SUBS(전화, 7, 10000000)
