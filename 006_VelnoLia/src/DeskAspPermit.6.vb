@@ -85,9 +85,9 @@ Partial Public Class DeskAspPermit
         ' connection and close it again themselves.
         Dim cn2 As New OleDbConnection(config.HostConnStr)
 
-        ' The filter compares the 제품키 column with the 사용자수 value read from the grid, and only the
+        ' The filter compares the 제품키 column with the row's grid번호 value held in 제품키, and only the
         ' first returned row is changed.
-        Dim sql2 As String = "select * from kt유저등록 where 제품키= " & 사용자수
+        Dim sql2 As String = "select * from kt유저등록 where 제품키= " & 제품키
 
         cd2 = New OleDbDataAdapter(sql2, cn2)
         ' The command builder derives the UPDATE from this SELECT, so Update fails unless the
@@ -252,6 +252,11 @@ Partial Public Class DeskAspPermit
             Exit Sub
         End Try
 
+        If Not 일괄 Then
+            MsgBox("삭제하지 못했습니다.", MsgBoxStyle.Critical, "일괄삭제")
+            Exit Sub
+        End If
+
         fs조회(0)
 
 
@@ -411,9 +416,9 @@ Partial Public Class DeskAspPermit
             dr("사용자수") = 사용자수
             dr("최종컴퓨터명") = config.xCPU
             dr("최종사용담당자") = config.xJIGWON명 & "->" & Format(config.x가상시계, "yyyy-MM-dd")
-            ' The last two characters of config.xCPU are appended to the pattern itself, so Format
-            ' treats them as pattern characters.
-            dr("최종접속일") = Format(Now, "yyyy-MM-dd" & util.drRIGHT(config.xCPU, 2))
+            ' The last two characters of config.xCPU are appended after the formatted date, so they
+            ' are stored as they are.
+            dr("최종접속일") = Format(Now, "yyyy-MM-dd") & util.drRIGHT(config.xCPU, 2)
             dr("순번") = i + j
 
             dt2.Rows.Add(dr)
