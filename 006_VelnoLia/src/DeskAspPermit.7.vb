@@ -27,8 +27,9 @@ Partial Public Class DeskAspPermit
 
         If MsgBox(drLQ.보안.eaFkVdCf4(578318) & cb딜러지정.Text & drLQ.보안.eaFkVdCf4(578368) & tb가상SN1.Text.Trim & drLQ.보안.eaFkVdCf4(578380) & tb가상SN2.Text.Trim & drLQ.보안.eaFkVdCf4(578386) & tb판매내역.Text, MsgBoxStyle.YesNo, drLQ.보안.eaFkVdCf4(578398) & DTOC4(dt판매일.Value, False)) = MsgBoxResult.No Then Exit Sub
 
-        Dim 등록문 As String = drLQ.보안.eaFkVdCf4(578412) & cb딜러지정.Text & drLQ.보안.eaFkVdCf4(578470) & DTOC(Today, False, 0) & drLQ.보안.eaFkVdCf4(578502) & DTOC(dt판매일.Value, False, 0) & drLQ.보안.eaFkVdCf4(578524) & tb판매내역.Text & drLQ.보안.eaFkVdCf4(578530) & config.xJIGWON명 & drLQ.보안.eaFkVdCf4(578554) & Format(config.x가상시계, drLQ.보안.eaFkVdCf4(578560)) & drLQ.보안.eaFkVdCf4(578602) & drVAL(tb가상SN1.Text, True) & drLQ.보안.eaFkVdCf4(578636) & drVAL(tb가상SN2.Text, True)
+        Dim 등록문 As String = drLQ.보안.eaFkVdCf4(578412) & cb딜러지정.Text.Replace("'", "''") & drLQ.보안.eaFkVdCf4(578470) & DTOC(Today, False, 0) & drLQ.보안.eaFkVdCf4(578502) & DTOC(dt판매일.Value, False, 0) & drLQ.보안.eaFkVdCf4(578524) & tb판매내역.Text.Replace("'", "''") & drLQ.보안.eaFkVdCf4(578530) & config.xJIGWON명 & drLQ.보안.eaFkVdCf4(578554) & Format(config.x가상시계, drLQ.보안.eaFkVdCf4(578560)) & drLQ.보안.eaFkVdCf4(578602) & drVAL(tb가상SN1.Text, True) & drLQ.보안.eaFkVdCf4(578636) & drVAL(tb가상SN2.Text, True)
         Dim 등록결과 As Boolean = NoneQryHome(등록문, "")
+        If Not 등록결과 Then Return
 
         Dim 로컬연결 As OleDbConnection = New OleDbConnection(config.ConnStr)
         로컬연결.Open()
