@@ -47,10 +47,10 @@ Partial Public Class DeskAspPermit
         ' delete.
         If MsgBox(str, MsgBoxStyle.YesNo, HPCODE & " / " & KTPHISTx & " / " & 사업번호) = MsgBoxResult.No Then Exit Sub
 
-        ' The history row's KTPHISTx value is matched against the DRCODE column, and only rows
+        ' The history row's KTPHISTx value is matched against the KTPHIST column, and only rows
         ' whose HISTcode contains HT8 are removed. The integer is joined straight into the SQL
         ' text.
-        Dim 삭제SQL = "DELETE FROM KTPHIST WHERE (HISTcode Like '%HT8%') and DRCODE=" & KTPHISTx
+        Dim 삭제SQL = "DELETE FROM KTPHIST WHERE (HISTcode Like '%HT8%') and KTPHIST=" & KTPHISTx
         Dim HTSQLBool As Boolean
         Try
             ' The delete runs through the web service. If it throws, the message is shown and the
@@ -83,7 +83,7 @@ Partial Public Class DeskAspPermit
 
     Private Sub bt제품사업번호변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt제품사업번호변경.Click
         Dim RowIdx As Integer = FpS.ActiveRowIndex
-        If FpS세부.RowCount = 0 Then Exit Sub
+        If FpS.RowCount = 0 Then Exit Sub
         Dim DRCODE As Integer = CInt(FpS.Cells(RowIdx, SH.pos("DRCODEx", True, True)).Text)
         Dim HPCODE As String = FpS.Cells(RowIdx, SH.pos("HPCODEx", True, True)).Text
         Dim BIGO As String = FpS.Cells(RowIdx, SH.pos("BIGOx", True, True)).Text
@@ -163,9 +163,10 @@ Partial Public Class DeskAspPermit
 
     Private Sub ctm상호변경_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm상호변경.Click
 
-        ' Unlike the other handlers, this one has no empty-grid check before reading the active
+        ' Like the other handlers, this one exits on an empty grid before reading the active
         ' row.
         Dim RowIdx As Integer = FpS.ActiveRowIndex
+        If FpS.RowCount = 0 Then Exit Sub
 
         Dim DRCODE As Integer = CInt(FpS.Cells(RowIdx, SH.pos("DRCODEx", True, True)).Text)
         Dim 거래처 As String = FpS.Cells(RowIdx, SH.pos("거래처x", True, True)).Text
