@@ -77,7 +77,7 @@ Partial Public Class DeskAspPermit
         Next
 
         'db write
-        If ehv <> iData Then
+        If ehr AndAlso ehv <> iData Then
             util.cfg(ehx, iData)
         End If
 
