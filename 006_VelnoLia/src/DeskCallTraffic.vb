@@ -202,15 +202,15 @@ Public Class DeskCallTraffic
             Next
         Next
 
-        ' For each column, including total column 6, the scan covers rows 1 to 16 only, so the
-        ' 07~08 and 00~01 slots and the total row are never compared. Despite their names, r_min
+        ' For each column, including total column 6, the scan covers rows 0 to 16 only, so the
+        ' 00~01 slot and the total row are never compared. Despite their names, r_min
         ' keeps the row of the largest value and c_max the row of the smallest. Strict comparisons
         ' keep the earliest row on ties.
         For c = c1 To lastCol
             r_max = 0 : r_min = 0 : c_max = 0 : c_min = 999999999
 
             '강조시에 시각에 null/합계 제외
-            For r = 1 To lastRow - 2
+            For r = 0 To lastRow - 2
                 If drVAL(fps.Cells(r, c).Text, True) > r_max Then
                     r_max = drVAL(fps.Cells(r, c).Text, True)
                     r_min = r
@@ -221,7 +221,7 @@ Public Class DeskCallTraffic
                 End If
             Next
             ' If every scanned value is 0, r_max is never exceeded and r_min stays 0, so row 0 is
-            ' painted red. The blue row is always at least 1, because any value below 999999999
+            ' painted red. The blue row is always a scanned row, because any value below 999999999
             ' replaces the start value.
             fps.Cells(r_min, c).ForeColor = Color.White
             fps.Cells(r_min, c).BackColor = Color.Red
@@ -356,10 +356,10 @@ Public Class DeskCallTraffic
 
     Private Sub bt금년_Click(sender As System.Object, e As System.EventArgs) Handles bt금년.Click
         Try
-            ' Year bounds are made by appending "-01-01" and "-12-31" to the first two characters
+            ' Year bounds are made by appending "-01-01" and "-12-31" to the first four characters
             ' of DTOC's output.
-            dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "-01-01")
-            dt2.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "-12-31")
+            dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
@@ -367,8 +367,8 @@ Public Class DeskCallTraffic
     Private Sub bt전년_Click(sender As System.Object, e As System.EventArgs) Handles bt전년.Click
         Try
             ' dt2 is built from the moved dt1, so both bounds fall in the same earlier year.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "-01-01")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "-12-31")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
