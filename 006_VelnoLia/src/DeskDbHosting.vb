@@ -852,7 +852,7 @@ Public Class DeskDbHosting
             If p > 0 Then
                 Dim v As Integer : v = util.drVAL(util.SUBS(Me.lb관리코드.Text, p + 2, 10000000), True)
                 If v > 0 AndAlso v < 100 Then
-                    Me.up사용자수.Value = v
+                    Me.up사용자수.Value = Math.Min(CDec(v), Me.up사용자수.Maximum)
                 Else
                     Me.up사용자수.Value = 1
                 End If
