@@ -205,11 +205,11 @@ Public Class DeskDemoDown
             ds = UtilWebService.QryHome(sql, True)
             전체 = ds.Rows(0).Item(0)
 
-            sql = "select  Count(*) from firmlwer where 수집버전 = '" & config.x수집버전 & "' "
+            sql = "select  Count(*) from firmlwer where 폰번호 ='' and 수집버전 = '" & config.x수집버전 & "' "
             ds = UtilWebService.QryHome(sql, True)
             폰번호없음 = ds.Rows(0).Item(0)
 
-            sql = "select  Count(*) from firmlwer where 사업자 ='' and 수집버전 = '" & config.x수집버전 & "' "
+            sql = "select  Count(*) from firmlwer where 전화번호 ='' and 수집버전 = '" & config.x수집버전 & "' "
             ds = UtilWebService.QryHome(sql, True)
             전화번호없음 = ds.Rows(0).Item(0)
 
@@ -262,7 +262,8 @@ Public Class DeskDemoDown
             Me.FpS.Cells(i, Me.fo.pos("대표자", True, True)).Text = util.NullToStr(dr("대표자"))
             Me.FpS.Cells(i, Me.fo.pos("거래처오류", True, True)).Text = util.NullToStr(dr("거래처오류"))
             Me.FpS.Cells(i, Me.fo.pos("수집버전", True, True)).Text = util.NullToStr(dr("수집버전"))
-            f거래처 = util.NullToStr(dr("거래처명변경"))
+            f거래처 = util.NullToStr(dr("거래처"))
+            Me.FpS.Cells(i, Me.fo.pos("거래처명변경", True, True)).Text = util.NullToStr(dr("거래처명변경"))
             f전화번호 = util.NullToStr(dr("전화번호"))
             f폰번호 = util.NullToStr(dr("폰번호"))
 
@@ -271,10 +272,10 @@ Public Class DeskDemoDown
             Me.FpS.Cells(i, Me.fo.pos("종목", True, True)).Text = util.NullToStr(dr("종목"))
             Me.FpS.Cells(i, Me.fo.pos("전화번호", True, True)).Text = f전화번호
 
-            If util.drAT("시", f전화번호, False) > 0 Then i인식Run = i인식Run + 1
-            If util.drAT("구", f전화번호, False) > 0 Then i전체2 = i전체2 + 1
-            If util.drAT("동", f전화번호, False) > 0 Then i전체3 = i전체3 + 1
-            If util.drAT("시", f전화번호, False) > 0 And util.drAT("구", f전화번호, False) > 0 And util.drAT("동", f전화번호, False) > 0 Then i전체 = i전체 + 1
+            If util.drAT("시", util.NullToStr(dr("주소칸")), False) > 0 Then i인식Run = i인식Run + 1
+            If util.drAT("구", util.NullToStr(dr("주소칸")), False) > 0 Then i전체2 = i전체2 + 1
+            If util.drAT("동", util.NullToStr(dr("주소칸")), False) > 0 Then i전체3 = i전체3 + 1
+            If util.drAT("시", util.NullToStr(dr("주소칸")), False) > 0 And util.drAT("구", util.NullToStr(dr("주소칸")), False) > 0 And util.drAT("동", util.NullToStr(dr("주소칸")), False) > 0 Then i전체 = i전체 + 1
 
             Me.FpS.Cells(i, Me.fo.pos("인식", True, True)).Text = dr("인식")  '인식방법
 
@@ -312,7 +313,7 @@ Public Class DeskDemoDown
                 For j = i + 1 To Me.FpS.RowCount - 1
                     If ls폰번호 <> Me.FpS.Cells(j, Me.fo.pos("폰번호", True, True)).Text And f전화번호 = Me.FpS.Cells(j, Me.fo.pos("전화번호", True, True)).Text Then
                         Me.FpS.Cells(i, Me.fo.pos("거래처", True, True)).ForeColor = Color.Blue
-                        If ls사업자 = config.x수집버전 And config.x수집버전 = Me.FpS.Cells(j, Me.fo.pos("수집버전", True, True)).Text Then
+                        If ls사업자 = Me.FpS.Cells(j, Me.fo.pos("사업자", True, True)).Text And config.x수집버전 = Me.FpS.Cells(j, Me.fo.pos("수집버전", True, True)).Text Then
                             Me.FpS.Cells(i, Me.fo.pos("거래처", True, True)).ForeColor = Color.Red
 
                             i삭제Run = i삭제Run + 1
