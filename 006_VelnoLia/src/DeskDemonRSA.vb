@@ -113,6 +113,7 @@ Public Class DeskDemonRSA
         Dim dtHome As New DataTable
         Dim SQL As String = ""
         Dim mcnH As System.Data.OleDb.OleDbConnection = Nothing
+        Dim objReader As StreamReader = Nothing
 
         Try
             fpS.RowCount = 0
@@ -129,7 +130,7 @@ Public Class DeskDemonRSA
             ' the message, and the CORPORATION listing is skipped for this cycle.
             Dim path As String
             path = "D:\TaxFile\newTaxSign_2_0.txt"
-            Dim objReader As New StreamReader(path, System.Text.Encoding.Default)
+            objReader = New StreamReader(path, System.Text.Encoding.Default)
             Dim pBRNO(), strLine As String
             Dim pArrayList As New ArrayList
             Dim i As Integer
@@ -188,15 +189,16 @@ Public Class DeskDemonRSA
                 With dtHome.Rows(i)
                     fpS.Cells(i, 0).Text = .Item("BRNO")
                     fpS.Cells(i, 1).Text = .Item("JUSO")
-                    ' Arguments map by position: BRNO goes to c유효성결과 and JUSO goes to p사업번호. If
+                    ' Arguments map by position: JUSO goes to c유효성결과 and BRNO goes to p사업번호. If
                     ' F인증서복사 throws, the loop stops and the remaining rows are not processed.
-                    F인증서복사(.Item("BRNO"), .Item("JUSO"))
+                    F인증서복사(.Item("JUSO"), .Item("BRNO"))
                 End With
             Next
 
         Catch ex As Exception
             Label1.Text = ex.Message
         Finally
+            If objReader IsNot Nothing Then objReader.Close()
             mcnH.Close()
         End Try
 
@@ -443,7 +445,7 @@ Public Class DeskDemonRSA
         Dim SQL As String
         Dim IDX As Integer
 
-        SQL = "Select DC1 From PARYKTEXTDATA Where UPDT_ID=00"
+        SQL = "Select DC1 From PARYKTEXTDATA Where PSG_STS='S8' and UPDT_ID='00'"
 
         da = New System.Data.OleDb.OleDbDataAdapter(SQL, cn간편)
         dt = New System.Data.DataTable
