@@ -31,14 +31,19 @@ Partial Public Class DeskDownLoad
                 req.Method = "GET"
 
                 ' Failures in the web request or the read are not caught here.
-                response = req.GetResponse()
-                stream = response.GetResponseStream()
-                ' Encoding.Default is the machine's ANSI code page, so the page text is
-                ' decoded with that code page, not with UTF-8.
-                reader = New System.IO.StreamReader(stream, System.Text.Encoding.Default)
-                html = reader.ReadToEnd
-                reader.Close()
-                response.Close()
+                response = Nothing
+                reader = Nothing
+                Try
+                    response = req.GetResponse()
+                    stream = response.GetResponseStream()
+                    ' Encoding.Default is the machine's ANSI code page, so the page text is
+                    ' decoded with that code page, not with UTF-8.
+                    reader = New System.IO.StreamReader(stream, System.Text.Encoding.Default)
+                    html = reader.ReadToEnd
+                Finally
+                    If reader IsNot Nothing Then reader.Close()
+                    If response IsNot Nothing Then response.Close()
+                End Try
 
                 Dim sCut As String
                 sCut = "우편번호"
