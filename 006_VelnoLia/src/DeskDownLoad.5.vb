@@ -52,6 +52,7 @@ Partial Public Class DeskDownLoad
         Me.Cursor = Cursors.WaitCursor
 
         tmpConn = New OleDbConnection(config.HostConnStr)
+        Try
         tmpConn.Open()
         mCmd = tmpConn.CreateCommand
         mCmd.CommandText = "select count(*) as cha from myung where VER_NO=?"
@@ -325,12 +326,15 @@ Partial Public Class DeskDownLoad
 
         End If
         Me.Text = FpS.RowCount & " 명/중복  " & mVerCount & "명/" & mYCount & "차/" & li_TeleNo & "전화예약/ " & li_done & "차 완료 "
-        If FpS.RowCount > 0 Then lb안내.Text = "완료율 " & util.TRA((li_cha_no / FpS.RowCount) * 100, "999.9", " ", -1, -1).Trim & "% " & li_cha_no & "명"
+        If FpS.RowCount > 0 Then lb안내.Text = "완료율 " & util.TRA((li_done / FpS.RowCount) * 100, "999.9", " ", -1, -1).Trim & "% " & li_done & "명"
         mLoaded = True
         Me.Cursor = Cursors.Arrow
         Fp.Visible = True
         pb시디.Visible = False
         Me.ctm새로고침.Enabled = True
+        Finally
+            tmpConn.Close()
+        End Try
     End Sub
 
 
