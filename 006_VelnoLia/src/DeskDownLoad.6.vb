@@ -472,7 +472,7 @@ Partial Public Class DeskDownLoad
                 & TRA(If(fnw = 0, 0, fnz / fnw * 100), enOkNhWuVuCNOPbMVj.eaFkVdCf4(659706), enOkNhWuVuCNOPbMVj.eaFkVdCf4(659718)).Trim & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659724) _
                 & fob & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659740) & foe & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659756) & fof & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659774) _
                 & fog & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659790) _
-                & (fnw - foc) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659806) _
+                & (fog - foc) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659806) _
                 & foc & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659822) _
                 & TRA(If(fog = 0, 0, foc / fog * 100), enOkNhWuVuCNOPbMVj.eaFkVdCf4(659828), enOkNhWuVuCNOPbMVj.eaFkVdCf4(659840)).Trim & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659846) _
                 & foi & enOkNhWuVuCNOPbMVj.eaFkVdCf4(659862) _
