@@ -241,6 +241,7 @@ Partial Public Class DeskDownLoad
         ' closed at the end of fpc.
         cn1 = New OleDb.OleDbConnection(ConnStr)
         cn1.Open()
+        Try
         co1 = cn1.CreateCommand()
 
         ' ck앞자검색 chooses the query. Checked means names that start with 검색업체. Unchecked means
@@ -274,7 +275,7 @@ Partial Public Class DeskDownLoad
             결과 = STRT(결과, "(주)", "").Trim
             ' Each item is fixed-width text built from the count, d_com_NO, date, company,
             ' phone and d_lname, with U_ORGAN and SEQ_NO appended.
-            Me.cb거래처.Items.Add(drSTR(찾은수, 2) + " " + drSTR(r2("d_com_NO"), 6) + " " + prtASPACE(r2("d_date"), 14) + "" + prtASPACE(r2("d_company"), 40) + "" + prtASPACE(결과전화, 14) + "" + prtASPACE(r2("d_lname"), 20) + "" + r2("U_ORGAN") + "" + r2("SEQ_NO"))
+            Me.cb거래처.Items.Add(drSTR(찾은수, 2) + " " + drSTR(r2("d_com_NO"), 6) + " " + prtASPACE(r2("d_date"), 14) + "" + prtASPACE(r2("d_company"), 40) + "" + prtASPACE(결과전화, 14) + "" + prtASPACE(r2("d_lname"), 20) & "" & r2("U_ORGAN") & "" & r2("SEQ_NO"))
             ' A record matches when its cleaned phone has at least 7 characters and contains
             ' the last four characters of 검색전화, or when its cleaned name is 10 characters long
             ' and equals ii. For example, 검색전화 "0212345678" gives "5678", which is found in
@@ -324,7 +325,9 @@ Partial Public Class DeskDownLoad
                 Me.cb거래처.Text = Me.cb거래처.Items(찾은수 - 1)
             End If
         End If
-        cn1.Close()
+        Finally
+            cn1.Close()
+        End Try
     End Sub
 
 #End Region
