@@ -58,7 +58,7 @@ Partial Public Class DeskDownLoad
         il = FpS.ActiveRowIndex
 
         ' With no items, SelectedIndex is -1, so there would be no id to read.
-        If (cb거래처.Items.Count = 0) Then
+        If (cb거래처.Items.Count = 0) Or (cb거래처.SelectedIndex = -1) Then
             Call util.SIGN("상담환경이 초기화 되어서 작업을 진행할 수 없습니다.", 1, "", True, False, True)
             Exit Sub
         End If
@@ -86,6 +86,7 @@ Partial Public Class DeskDownLoad
         ' When no row has this 순서, the value is shown and nothing is saved.
         If ddr = -1 Then
             Call MsgBox(ix, 64, "")
+            Cursor = Cursors.Arrow
             Exit Sub
         End If
         fml(ddr)("기록인") = i9
@@ -161,6 +162,7 @@ Partial Public Class DeskDownLoad
         ir.DataLoad()
         ir.isLoad = True
         ir.ShowDialog()
+        ir.Dispose()
 
         Cursor = Cursors.Arrow
     End Sub
@@ -473,5 +475,6 @@ Partial Public Class DeskDownLoad
         Dim ir As BackUpHomePage
         ir = New BackUpHomePage()
         ir.ShowDialog()
+        ir.Dispose()
     End Sub
 End Class
