@@ -254,13 +254,15 @@ Partial Public Class DeskDownLoad
             Me.Cursor = Cursors.WaitCursor
 
             '백업이 상호가 "" 맥주소 ""
-            fml.Sort = "백업수정일 asc"
+            fml.Sort = "전번 asc"
             For n = 0 To FpS.RowCount - 1
                 전화 = FpS.Cells(n, foo.pos("전화번호", True, True)).Value
                 상호 = FpS.Cells(n, foo.pos("상호", True, True)).Text
                 h상호 = FpS.Cells(n, foo.pos("최근맥", True, True)).Text
                 vtel = FpS.Cells(n, foo.pos("HTEL", True, True)).Text
                 hTel = FpS.Cells(n, foo.pos("HBP", True, True)).Text
+                vh = FpS.Cells(n, foo.pos("HBP", True, True)).Text
+                vhbp = FpS.Cells(n, foo.pos("HTEL", True, True)).Text
 
 
                 Dim sColor As Color
@@ -285,6 +287,7 @@ Partial Public Class DeskDownLoad
                         ' changed in fml are not saved by this run.
                         If a1 = -1 Then
                             MsgBox(전화, MsgBoxStyle.Information, "비교자료 확인 불가")
+                            Me.Cursor = Cursors.Arrow
                             Exit Sub
                         End If
                         '처리
@@ -304,6 +307,7 @@ Partial Public Class DeskDownLoad
                         a1 = fml.Find(전화)
                         If a1 = -1 Then
                             MsgBox(전화, MsgBoxStyle.Information, "비교자료 확인 불가")
+                            Me.Cursor = Cursors.Arrow
                             Exit Sub
                         End If
                         '처리
@@ -323,6 +327,7 @@ Partial Public Class DeskDownLoad
                         a1 = fml.Find(전화)
                         If a1 = -1 Then
                             MsgBox(전화, MsgBoxStyle.Information, "비교자료 확인 불가")
+                            Me.Cursor = Cursors.Arrow
                             Exit Sub
                         End If
                         '처리
