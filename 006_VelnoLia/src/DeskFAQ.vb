@@ -635,6 +635,7 @@ L1:
 
     Private Sub ckOR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckOR.CheckedChanged
         ' Toggling AND/OR re-runs the local search at once.
+        If Me.dt Is Nothing Then Exit Sub
         F검색()
     End Sub
 
