@@ -284,13 +284,13 @@ Partial Public Class DeskLoginSelector
     ''' AddMonths clamps the day, so Jan 31 becomes Feb 28 or 29.
     ''' </summary>
     Private Sub bt다음달_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt다음달.Click
-        dt0.Value = dt0.Value.AddMonths(1)
         fyu = True
+        dt0.Value = dt0.Value.AddMonths(1)
     End Sub
 
     Private Sub bt전월_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전월.Click
-        dt0.Value = dt0.Value.AddMonths(-1)
         fyu = True
+        dt0.Value = dt0.Value.AddMonths(-1)
     End Sub
 
     ''' <summary>
@@ -434,6 +434,16 @@ Partial Public Class DeskLoginSelector
         Dim BtS As String
         Dim Nt As String
         Dim ChColor As Boolean
+        For Rrg = 0 To 5
+            For Cno = 0 To 13
+                With FpS.Cells(((Rrg * 2) + 1), Cno)
+                    .ColumnSpan = 1
+                    .Text = ""
+                    .Note = ""
+                    .BackColor = System.Drawing.Color.Empty
+                End With
+            Next
+        Next
         If fp1_Sheet1.RowCount <= 0 Then
             Exit Sub
         End If
