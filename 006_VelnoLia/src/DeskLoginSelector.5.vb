@@ -13,6 +13,11 @@ Partial Public Class DeskLoginSelector
     ''' whether this is empty.
     ''' </summary>
     Private sSqlErrMsgs As String
+    ''' <summary>
+    ''' True when the last F수정 update raised an error, so EditModeOff restores the cell and skips
+    ''' F품명이력.
+    ''' </summary>
+    Private b수정실패 As Boolean
 
     ''' <summary>
     ''' Column positions in fp1_Sheet1. F수정 maps them to database column names, and EditModeOff
@@ -60,6 +65,7 @@ Partial Public Class DeskLoginSelector
                 ColumnName = "수정일"
         End Select
 
+        b수정실패 = False
         If ColumnName.Length = 0 Then Exit Sub
 
         Dim sSql As String
@@ -72,7 +78,7 @@ Partial Public Class DeskLoginSelector
                ",수정일 = getdate() " & _
                "WHERE (Auto_key = @KEY); "
 
-        Dim Dcn As New System.Data.SqlClient.SqlConnection(LormeLiaCom)
+        Using Dcn As New System.Data.SqlClient.SqlConnection(LormeLiaCom)
         Using sqlCmd As New SqlCommand()
             ' A newly created connection is always Closed, so this opens it on every call.
             If Dcn.State = ConnectionState.Closed Then Dcn.Open()
@@ -86,21 +92,24 @@ Partial Public Class DeskLoginSelector
                 .Parameters.AddWithValue("@KEY", autokey)
                 .Parameters.AddWithValue("@VAL", val)
             End With
-            ' Errors are shown and swallowed, so EditModeOff goes on to call F품명이력 whether or not
-            ' the update succeeded.
+            ' Errors are shown and recorded in b수정실패, so EditModeOff can skip F품명이력 when
+            ' the update failed.
             Try
                 sqlCmd.ExecuteNonQuery()
             Catch ex As SqlException
+                b수정실패 = True
                 MessageBox.Show(ex.Message.ToString, "동의어사전")
             Catch ex As Exception
+                b수정실패 = True
                 MessageBox.Show(ex.Message.ToString, "동의어사전")
             End Try
+        End Using
         End Using
     End Sub
 
     ''' <summary>
     ''' Looks in 동의어 for rows of the same 구분 whose 품명 equals either name parameter and whose dates
-    ''' cover the given period. It returns True only when the query runs and finds no rows. A found
+    ''' overlap the given period. It returns True only when the query runs and finds no rows. A found
     ''' row or any exception returns False, with the reason left in sSqlErrMsgs.
     ''' </summary>
     Private Function SelectData(ByVal 구분명 As String, ByVal 품명 As String, ByVal 동의어 As String, ByVal 시작일 As String, ByVal 종료일 As String, Optional ByVal autokey As Integer = 0) As Boolean
@@ -109,30 +118,32 @@ Partial Public Class DeskLoginSelector
 
         sSql = sSql + "SELECT Auto_key,구분,품명,동의어,시작일,종료일 "
         sSql = sSql + "FROM 동의어 " & "WHERE 구분=@구분명 "
-        sSql = sSql + "AND (품명=@품명 OR 품명=@동의어) "
+        sSql = sSql + "AND (품명=@품명 OR 품명=@동의어 "
 
-        ' When 품명 and 시작일 differ, both are read as integers through util.drVAL, after underscores
+        ' When 품명 and 동의어 differ, both are read as integers through util.drVAL, after underscores
         ' are replaced with %. One extra "or 품명='...'" clause is then appended for each integer
         ' after the start up to the end. For example, a start of 5 and an end of 7 add clauses for
         ' 6 and 7, and an end at or below the start adds none.
-        If 품명 <> 시작일 Then
+        If 품명 <> 동의어 Then
             Dim intStartCode As Integer
             Dim intEndCode As Integer
             Dim intCode As Integer = 0
 
             intStartCode = util.drVAL(Replace(품명, "_", "%"), True)
-            intEndCode = util.drVAL(Replace(시작일, "_", "%"), True)
+            intEndCode = util.drVAL(Replace(동의어, "_", "%"), True)
 
             For intCode = intStartCode + 1 To intEndCode
                 Dim strCode As String = intCode.ToString()
                 sSql = sSql & " or 품명='" & util.SUBS(strCode, 0, 4) & "-" & util.SUBS(strCode, 5, 2) & "-" & util.SUBS(strCode, 7, 2) & "'"
             Next
         End If
-        ' A stored row with a null 종료일 is compared as '99999999', so an open-ended row covers any
-        ' later end. For example, a row starting '20240101' with no end matches @시작일 '20240301'
-        ' and @종료일 '20241231', because '20240101' <= '20240301' and '99999999' >= '20241231'.
-        sSql = sSql & " AND 시작일 <= @시작일 " & _
-                       " AND (isnull(종료일, '99999999') >= @종료일) "
+        sSql = sSql & ") "
+        ' A stored row with a null 종료일, or an empty @종료일, is compared as '99999999', so an
+        ' open-ended period overlaps any later one. For example, a row starting '20240101' with no
+        ' end matches @시작일 '20240301' and @종료일 '20241231', because '20240101' <= '20241231'
+        ' and '99999999' >= '20240301'.
+        sSql = sSql & " AND 시작일 <= isnull(nullif(@종료일, ''), '99999999') " & _
+                       " AND (isnull(종료일, '99999999') >= @시작일) "
         ' Leaves the edited row out so it is not counted against its own period. The default
         ' autokey of 0 excludes nothing.
         If autokey > 0 Then
@@ -373,11 +384,11 @@ Partial Public Class DeskLoginSelector
                     vMode = "제어판"
                 End If
 
-                ' After the mode, the row's 품명, 시작일, 종료일 and 수정자 cell values fill SelectData's
-                ' parameters in that order. The row's key keeps the row itself out of the search.
+                ' After the mode, the row's 품명 (as both names), 시작일 and 종료일 cell values fill
+                ' SelectData's parameters in that order. The row's key keeps the row itself out of the search.
                 ' These cells are read after the edit, so the new value takes part in the check.
-                If Not SelectData(vMode, .Cells(.ActiveRowIndex, SPRCOL_품명).Value, .Cells(.ActiveRowIndex, SPRCOL_시작일).Value, .Cells(.ActiveRowIndex, SPRCOL_종료일).Value _
-                                  , .Cells(.ActiveRowIndex, SPRCOL_수정자).Value, .Cells(.ActiveRowIndex, SPRCOL_KEY).Value) Then
+                If Not SelectData(vMode, .Cells(.ActiveRowIndex, SPRCOL_품명).Value, .Cells(.ActiveRowIndex, SPRCOL_품명).Value, .Cells(.ActiveRowIndex, SPRCOL_시작일).Value _
+                                  , .Cells(.ActiveRowIndex, SPRCOL_종료일).Value, .Cells(.ActiveRowIndex, SPRCOL_KEY).Value) Then
                     MsgBox("겹치는 기간이 존재합니다.")
                     OnCustomNumChanged = False
                     .Cells(.ActiveRowIndex, .ActiveColumnIndex).Value = CustomNumOld
@@ -386,6 +397,11 @@ Partial Public Class DeskLoginSelector
                     ' F수정 receives the trimmed text, so the stored value never carries the
                     ' surrounding spaces that were typed.
                     Call F수정(.ActiveColumnIndex, .Cells(.ActiveRowIndex, SPRCOL_KEY).Value, CustomNumber)
+                    If b수정실패 Then
+                        OnCustomNumChanged = False
+                        .Cells(.ActiveRowIndex, .ActiveColumnIndex).Value = CustomNumOld
+                        Exit Sub
+                    End If
                     Call F품명이력(False, True)
                 End If
             End If
