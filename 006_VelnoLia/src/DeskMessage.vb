@@ -81,15 +81,16 @@ Partial Public Class Desk서비스메신저
             End With
         Else
 
-            sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(772152) & t1 & _
-                enOkNhWuVuCNOPbMVj.eaFkVdCf4(772236) & t3 + _
-                enOkNhWuVuCNOPbMVj.eaFkVdCf4(772276) & t3 + _
+            sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(772152) & t1.Replace("'", "''") & _
+                enOkNhWuVuCNOPbMVj.eaFkVdCf4(772236) & t3.Replace("'", "''") + _
+                enOkNhWuVuCNOPbMVj.eaFkVdCf4(772276) & t3.Replace("'", "''") + _
                 enOkNhWuVuCNOPbMVj.eaFkVdCf4(772316)
         End If
 
 
         HsConnClub = New OleDbConnection(ConnStr)
         HsConnClub.Open()
+        Try
 
         sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(772326) & sSql
 
@@ -98,6 +99,8 @@ Partial Public Class Desk서비스메신저
         Try
             a.Fill(dt2)
         Catch es1 As Exception
+            bt등급.Text = ""
+            F에러리포트(sSql & vbCrLf & es1.Message, "F등급표시", False)
             HsConnClub.Close()
             Exit Sub
         End Try
@@ -187,14 +190,13 @@ Partial Public Class Desk서비스메신저
 
                 If dt등록정보.Rows.Count = 0 And t2.Length > 0 AndAlso t2 <> enOkNhWuVuCNOPbMVj.eaFkVdCf4(772896) Then
 
-                    sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(772924) & t2 & _
+                    sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(772924) & t2.Replace("'", "''") & _
                             enOkNhWuVuCNOPbMVj.eaFkVdCf4(773016)
 
                     a = New OleDbDataAdapter(sSql, HostConn)
                     dt등록정보 = New DataTable
-                    a.Fill(dt등록정보)
-
                     Try
+                        a.Fill(dt등록정보)
                     Catch ex As Exception
 
                     End Try
@@ -229,7 +231,9 @@ Partial Public Class Desk서비스메신저
                 End With
             End If
         End If
+		Finally
 		HsConnClub.Close()
+		End Try
 
         Dim nn As Integer
 
@@ -265,10 +269,10 @@ Partial Public Class Desk서비스메신저
                 sSql = SUBS(sSql, 1, sSql.Length - 2)
                 sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(773272) & sSql & enOkNhWuVuCNOPbMVj.eaFkVdCf4(773356)
             Else
-                sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(773362) & t4 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(773442)
+                sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(773362) & t4.Replace("'", "''") & enOkNhWuVuCNOPbMVj.eaFkVdCf4(773442)
             End If
         Else
-            sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(773448) & t4 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(773528)
+            sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(773448) & t4.Replace("'", "''") & enOkNhWuVuCNOPbMVj.eaFkVdCf4(773528)
         End If
 
         a = New OleDbDataAdapter(sSql, HostConn)
