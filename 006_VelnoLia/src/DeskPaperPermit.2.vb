@@ -112,8 +112,8 @@ Partial Public Class DeskPaperPermit
                 End If
             Next
             Dim k As Integer = cb승인처조건.Items.IndexOf(xJIGWON명)
-            ' Selects the first item, which is ggx(0) whenever ggx is not empty.
-            cb승인처조건.SelectedIndex = 0
+            ' Selects the user's own branch when listed; otherwise the first item, which is ggx(0) whenever ggx is not empty.
+            If k >= 0 Then cb승인처조건.SelectedIndex = k Else cb승인처조건.SelectedIndex = 0
             If xJIGWON명 = "대림동" Or xJIGWON명 = "서울광진" Then
                 bt삭제.Visible = True
             Else
