@@ -62,6 +62,7 @@ Partial Public Class DeskPaperPermit
         End If
 
         Me.Cursor = Cursors.WaitCursor
+        Try
         dt_master = UtilWebService.QryHome(sql, True)
         dv_master = New DataView(dt_master)
         dv_master.RowStateFilter = DataViewRowState.CurrentRows
@@ -134,7 +135,7 @@ Partial Public Class DeskPaperPermit
             FpS.Cells(i2, ghx.pos("처리자전화", True, True)).Text = util.NullToStr(dv_master(i).Item("A.담당사원전화"))
             FpS.Cells(i2, ghx.pos("청구기간", True, True)).Text = util.NullToStr(dv_master(i).Item("A.로얄티1"))
             FpS.Cells(i2, ghx.pos("바코드번호", True, True)).Text = ""
-            FpS.Cells(i2, ghx.pos("출력", True, True)).Text = dv_master(i).Item("A.출고일자")
+            FpS.Cells(i2, ghx.pos("출력", True, True)).Text = util.NullToStr(dv_master(i).Item("A.출고일자"))
             Me.ghg = util.NullToStr(dv_master(i).Item("A.cod"))
             Me.ghh = util.NullToStr(dv_master(i).Item("A.cod9"))
             Me.ghi = util.NullToStr(dv_master(i).Item("A.기관부서구분"))
@@ -183,7 +184,9 @@ Partial Public Class DeskPaperPermit
             Me.Text = Me.Text & " 합산 " & util.TRG(m_SumSellPrice, config.xxPICPR, "").Trim
 
         End If
-        Me.Cursor = Cursors.Arrow
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
 
     End Sub
 
