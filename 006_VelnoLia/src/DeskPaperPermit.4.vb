@@ -68,11 +68,11 @@ Partial Public Class DeskPaperPermit
         Table = DT.NewRow
         Table.Item("작성자") = config.xCPU
         Table.Item("거래처코드") = gfz
-        Table.Item("거래처명") = ggc
+        Table.Item("거래처명") = gga
         Table.Item("전화") = ggb
         Table.Item("거래처담당자") = ggg
-        Table.Item("거래처핸드폰") = ggh
-        Table.Item("주소") = ggi
+        Table.Item("거래처핸드폰") = ggi
+        Table.Item("주소") = ggc
         Table.Item("거래처팩스") = ggd
         Table.Item("거래처유형") = gge
         Table.Item("유통경로") = ggf
@@ -189,7 +189,7 @@ Partial Public Class DeskPaperPermit
             [USING] = NullToStr(Table("주문번호"))
             ' If the DRLEFT test finds the row already carrying the marker, nothing is written and
             ' the grid is not reloaded.
-            If DRLEFT([USING], 5) <> "주문번호" Then
+            If DRLEFT([USING], 5) <> "주문번호:" Then
                 Table("주문번호") = "주문번호:" & [USING]
                 Table("승인") = config.xJIGWON명 & "가상날자" & Format(config.x가상시계, "0000-00-00")
 
