@@ -138,6 +138,8 @@ Partial Public Class DeskPaperPermit
                .ActionDZ = CDUnZipNET.DUZACTION.DUZACTION_UnZip
             End With
          Catch ex As Exception
+            lb다운로드중.Visible = False
+            Cursor = Cursors.Arrow
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "원격저장실패")
             Return False
          End Try
