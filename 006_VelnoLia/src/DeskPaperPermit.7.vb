@@ -87,7 +87,7 @@ Partial Public Class DeskPaperPermit
                     .fpS.Cells(n_Count, .pos("주소지", True)).Text = FpS.Cells(lp, ghx.pos("주소지", True, True)).Text
                     .fpS.Cells(n_Count, .pos("주문일자", True)).Text = FpS.Cells(lp, ghx.pos("주문일자", True, True)).Text
                     .fpS.RowCount += 1 : n_Count = .fpS.RowCount - 1
-                    .fpS.Cells(n_Count, .pos("주소지", True)).Text = FpS.Cells(lp, ghx.pos("주소지", True, True)).Text
+                    .fpS.Cells(n_Count, .pos("상호", True)).Text = FpS.Cells(lp, ghx.pos("주소지", True, True)).Text
                     ' On the address row, the cell under 상호 spans four columns.
                     .fpS.Cells(n_Count, .pos("상호", True)).ColumnSpan = 4
                     ' The border covers every column of the address row, closing off each
@@ -267,12 +267,12 @@ Partial Public Class DeskPaperPermit
                         ' date equal to the picker's, and an empty fr_지사명.
                         If n_proc첨자 > -1 And (s_proc처방코드 = "정기구독" Or s_proc처방코드 = "지사번호없음") Then
                             If s_proc사용일자 = util.DTOC(dt송장번호.Value, False, 0) And s_proc지사명 = "" Then
-                                ' The update writes this text into fr_처방코드. Unless the text is
-                                ' '21', the row then fails the SELECT filter, so a later import
+                                ' The update writes this text into fr_지사명, so the row's
+                                ' fr_지사명 is no longer empty and a later import
                                 ' skips it.
                                 s_proc지사명 = CStr(n_proc송장번호(n_proc첨자))
                                 ocm.CommandText = "Update tb_SongJangProc Set " _
-                                        & " fr_처방코드 = ? " _
+                                        & " fr_지사명 = ? " _
                                         & ",fr_고갱님 = ?" _
                                         & ",fr_가상시계 = ?" _
                                         & " Where fr_ProcIndex= ?"
