@@ -27,7 +27,7 @@ Public Class DeskQnaIntel
     Public pSel As Integer = -1
     ''' <summary>
     ''' Raw rows from every query of the last search, appended in query order (FAQ, then answer,
-    ''' then question); the lstItem handlers index into it by row number.
+    ''' then question); each lstItem row keeps the number of its row here in its Tag.
     ''' </summary>
     Public dt검색결과 As New DataTable
     ''' <summary>
@@ -320,7 +320,7 @@ Public Class DeskQnaIntel
                     End If
                 Next
                 If sqlFAQ.Length > 0 Then
-                    sqlFAQ = "%" & SUBS(sqlFAQ, 1, sqlFAQ.Length - 4) & "%"
+                    sqlFAQ = "%" & SUBS(sqlFAQ, 1, sqlFAQ.Length - VB6_DEL.Length - 1) & "%"
                     sql = "select * from item_faq where faq like ?"
                     Adpt = New OleDb.OleDbDataAdapter(sql, Conn)
                     Adpt.SelectCommand.Parameters.AddWithValue("?", sqlFAQ)
@@ -356,7 +356,7 @@ Public Class DeskQnaIntel
                     ' Same rows as the answer search but matched on the question column.
                     sql = "select * from item_board where wdate>= '" & VB6_DATE & "'" & " and (question like ?) order by wdate desc"
                     Adpt = New OleDb.OleDbDataAdapter(sql, Conn)
-                    Adpt.SelectCommand.Parameters.AddWithValue("?", sqlQuestion)
+                    Adpt.SelectCommand.Parameters.AddWithValue("?", "%" & sqlQuestion & "%")
                     Adpt.Fill(dt검색결과)
                 End If
             End If
@@ -377,7 +377,7 @@ Public Class DeskQnaIntel
                     Dim idx As Integer = Me.lstItem.RowCount - 1
                     lstItem.Cells(idx, pItemList.pos("질문내용", True, True)).Text = NullToStr(dt검색결과.Rows(i)("question"))
                     lstItem.Cells(idx, pItemList.pos("질문번호", True, True)).Text = sno
-                    lstItem.Cells(idx, pItemList.pos("답변유무", True, True)).Text = CStr(질문번호)
+                    Me.lstItem.Rows(idx).Tag = i
                     lstItem.Cells(idx, pItemList.pos("질문일자", True, True)).Text = CStr(dt검색결과.Rows(i)("wdate"))
                     ' grade "0" rows are tinted turquoise and "1" rows green; any other grade
                     ' leaves the default colour.
@@ -414,14 +414,14 @@ Public Class DeskQnaIntel
     End Sub
 
     ''' <summary>
-    ''' Uses the number in lstItem column 2. Zero means no answer exists; a positive number opens
+    ''' Uses the hino of the result row behind the active lstItem row. Zero means no answer exists; a positive number opens
     ''' the help page from UtilWebService.url_Help; a negative number uses its absolute value in a
     ''' fixed detail address.
     ''' </summary>
     Private Sub bt상세설명_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt상세설명.Click
         If Me.lstItem.RowCount = 0 Then Exit Sub
         Dim sel_row As Integer = Me.lstItem.ActiveRowIndex
-        Dim 질문번호 As Integer = CInt(drVAL(Me.lstItem.Cells(sel_row, 2).Text, True))
+        Dim 질문번호 As Integer = CInt(NullToNum(dt검색결과.Rows(CInt(Me.lstItem.Rows(sel_row).Tag))("hino")))
         If 질문번호 = 0 Then
             SIGN("답변이 없습니다. 바로 확인 누르시면 됩니다.", 1, , True, False, True)
         Else
@@ -522,13 +522,13 @@ Public Class DeskQnaIntel
     End Sub
 
     ''' <summary>
-    ''' Shows the answer from the dt검색결과 row with the same index as the active lstItem row.
+    ''' Shows the answer from the dt검색결과 row recorded in the active lstItem row's Tag.
     ''' </summary>
     Private Sub lstItem_SelectionChanged(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.SelectionChangedEventArgs) Handles FpItem.SelectionChanged
         Dim sel_row As Integer = Me.lstItem.ActiveRowIndex
 
         If Me.lstItem.RowCount = 0 Then Exit Sub
-        Me.tb답변내용.Text = NullToStr(dt검색결과.Rows(sel_row)("answer"))
+        Me.tb답변내용.Text = NullToStr(dt검색결과.Rows(CInt(Me.lstItem.Rows(sel_row).Tag))("answer"))
     End Sub
 
     ''' <summary>
@@ -537,7 +537,7 @@ Public Class DeskQnaIntel
     Private Sub lstItem_TextTipFetch(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.TextTipFetchEventArgs) Handles FpItem.TextTipFetch
         If Me.lstItem.RowCount = 0 Then Exit Sub
         Dim sel_row As Integer = e.Row
-        e.TipText = NullToStr(dt검색결과.Rows(sel_row)("answer"))
+        e.TipText = NullToStr(dt검색결과.Rows(CInt(Me.lstItem.Rows(sel_row).Tag))("answer"))
         e.WrapText = True
         e.TipWidth = 500
         e.ShowTip = True

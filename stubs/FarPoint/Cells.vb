@@ -745,6 +745,15 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
+        Public Property Tag As Object
+            Get
+                Return Info.Tag
+            End Get
+            Set(ByVal v As Object)
+                SetAll(Sub(li) li.Tag = v)
+            End Set
+        End Property
+
         Public Property Visible As Boolean
             Get
                 Return Info.Visible
