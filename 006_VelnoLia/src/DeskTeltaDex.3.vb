@@ -403,13 +403,12 @@ Partial Public Class DeskTeltaDex
         ' The helper receives the request and result paths as its arguments and runs hidden with
         ' temp as its working folder.
         ers = New System.Diagnostics.ProcessStartInfo(erm & "KTBNAME.exe", _
-            "" & eru & " " & erv)
+            """" & eru & """ """ & erv & """")
         ers.WorkingDirectory = erm & "temp"
         ers.WindowStyle = ProcessWindowStyle.Hidden
 
 
-        ert = New System.Diagnostics.Process()
-        System.Diagnostics.Process.Start(ers)
+        ert = System.Diagnostics.Process.Start(ers)
         ' The timer starts only after the helper is launched; esa, set above, is the start of its
         ' 120-second limit.
         tm결과찾기.Enabled = True
