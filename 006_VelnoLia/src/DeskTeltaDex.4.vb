@@ -424,8 +424,10 @@ Partial Public Class DeskTeltaDex
         ers.WorkingDirectory = erm & enOkNhWuVuCNOPbMVj.eaFkVdCf4(606568)
         ers.WindowStyle = ProcessWindowStyle.Hidden
         '
+        If ert IsNot Nothing Then ert.Dispose()
         ert = New System.Diagnostics.Process()
-        System.Diagnostics.Process.Start(ers)
+        ert.StartInfo = ers
+        ert.Start()
         '
         '
         tm결과찾기.Enabled = True
