@@ -215,7 +215,8 @@ Partial Public Class DeskTeltaDex
             MsgBox("COM객체가 반환되지 않았습니다.<br>" + _
                 "엑셀 프로세스가 종료되지 않는 근본적인 이유는" + _
                 "익스플로어용 COM객체가 반환되지않았기 때문입니다." + _
-                "또한 사용중인 엑셀문서가 종료되지않았을 경우에도 발생합니다.")
+                "또한 사용중인 엑셀문서가 종료되지않았을 경우에도 발생합니다." + vbCrLf + ex.Message)
+            Return
         End Try
 
         If fpCopy.IsExcelFile(Path2) = False Then
@@ -313,13 +314,15 @@ Partial Public Class DeskTeltaDex
             ' If no row was changed above, Update has nothing to send.
             da.Update(dt)
 
-            fpS.Cells(nRow, fpU.pos(cts.금액, True, True)).Text = 0
-            fpS.Cells(nRow, fpU.pos(cts.입금액, True, True)).Text = 0
-
+            If 파일인덱스값.Trim <> "" AndAlso dt.Rows.Count > 0 Then
+                fpS.Cells(nRow, fpU.pos(cts.금액, True, True)).Text = 0
+                fpS.Cells(nRow, fpU.pos(cts.입금액, True, True)).Text = 0
+            End If
 
         Catch ex As Exception
 
             lb안내.Text = "에러 메세지 -->" + ex.Message
+            Return
 
         End Try
 
