@@ -140,6 +140,7 @@ Partial Public Class DeskTeltaDex
             cn.Close()
             Dim fSheet As TIOSHEET = New TIOSHEET(일련번호, 번호)
             fSheet.ShowDialog()
+            fSheet.Dispose()
         End If
     End Sub
 
@@ -193,9 +194,9 @@ Partial Public Class DeskTeltaDex
     Private Shadows Sub eva(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb품명.GotFocus, tb규격.GotFocus
         Select Case config.cfgFHAN_ON2
             Case 1
-                tb품명.ImeMode = System.Windows.Forms.ImeMode.Hangul
+                CType(sender, System.Windows.Forms.Control).ImeMode = System.Windows.Forms.ImeMode.Hangul
             Case 2
-                tb품명.ImeMode = System.Windows.Forms.ImeMode.Alpha
+                CType(sender, System.Windows.Forms.Control).ImeMode = System.Windows.Forms.ImeMode.Alpha
         End Select
     End Sub
 
@@ -301,6 +302,7 @@ Partial Public Class DeskTeltaDex
 
     Private Shadows Sub evi(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품목붙여넣기.Click
         tb품명.Text = Clipboard.GetText
+        esp = False
         eux(sender, e)
     End Sub
 
