@@ -161,33 +161,34 @@ Partial Public Class DeskTeltaDex
 
         'Connection을 엽니다.
         oleConnection.Open()
+        Try
 
         Dim cmd = oleConnection.CreateCommand
 
         ' OLE DB binds ? placeholders by their position in the Parameters collection, not by name,
         ' so the order of this collection is what pairs values with the VALUES list.
         cmd.Parameters.Clear()
+        cmd.Parameters.Add("@순번", OleDb.OleDbType.Integer)
+        cmd.Parameters.Add("@관리번호", OleDb.OleDbType.Integer)
+        cmd.Parameters.Add("@거래일자", OleDb.OleDbType.VarWChar)
+
         cmd.Parameters.Add("@직원번호", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("@입금번호", OleDb.OleDbType.Integer)
-        cmd.Parameters.Add("@입금계좌", OleDb.OleDbType.VarWChar, 8)
+        cmd.Parameters.Add("@습득번호", OleDb.OleDbType.Integer)
+        cmd.Parameters.Add("@거래처번호", OleDb.OleDbType.Integer)
 
         cmd.Parameters.Add("@입금액", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("@출금액", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("@수입액", OleDb.OleDbType.Integer)
-
-        cmd.Parameters.Add("@전표내역", OleDb.OleDbType.VarWChar, 255)
-
-        cmd.Parameters.Add("@부가세", OleDb.OleDbType.Decimal)
-        cmd.Parameters.Add("@순수익", OleDb.OleDbType.Decimal)
-        cmd.Parameters.Add("@매출액", OleDb.OleDbType.Decimal)
-        cmd.Parameters.Add("@공급가", OleDb.OleDbType.Decimal)
+        cmd.Parameters.Add("@지출액", OleDb.OleDbType.Integer)
 
         cmd.Parameters.Add("@참조코드", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("@연결코드", OleDb.OleDbType.Integer)
-        cmd.Parameters.Add("@박스개수", OleDb.OleDbType.Decimal)
 
-        cmd.Parameters.Add("@유형", OleDb.OleDbType.Integer)
-        cmd.Parameters.Add("@전표문서", OleDb.OleDbType.VarWChar, 255)
+        cmd.Parameters.Add("@매출액", OleDb.OleDbType.Decimal)
+        cmd.Parameters.Add("@순수익", OleDb.OleDbType.Decimal)
+
+        cmd.Parameters.Add("@전표내역", OleDb.OleDbType.VarWChar, 255)
         cmd.Parameters.Add("@바이너리", OleDb.OleDbType.VarWChar, 255)
 
 
@@ -303,7 +304,9 @@ Partial Public Class DeskTeltaDex
         Next
         ' etz receives the connection while it is still open, before Close.
         etz(oleConnection)
+        Finally
         oleConnection.Close()
+        End Try
 
         MsgBox("일괄 발행을 완료했습니다~!")
     End Sub
@@ -424,12 +427,13 @@ Partial Public Class DeskTeltaDex
 
         ' Index 1 adds [출금액] = 0 and index 2 adds [입금액] = 0; index 0 adds no condition. evu uses
         ' the same meaning of these indexes.
+        If StrSQL = "" Then StrSQL = "(1 = 1)"
         Select Case cb입출금.SelectedIndex
             Case 0
             Case 1
-                StrSQL &= " and [출금액] = 0"
+                StrSQL = "(" & StrSQL & ") and [출금액] = 0"
             Case 2
-                StrSQL &= " and [입금액] = 0"
+                StrSQL = "(" & StrSQL & ") and [입금액] = 0"
         End Select
 
 
