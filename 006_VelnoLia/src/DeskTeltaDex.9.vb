@@ -46,6 +46,7 @@ Partial Public Class DeskTeltaDex
         Catch ex As Exception
             lb안내.Text = lb안내.Text & eaFkVdCf4(618058) & ex.Message
             lb안내.ForeColor = Color.Red
+            conn.Close()
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End Try
