@@ -453,14 +453,14 @@ Public Class DeskTeltaDex10
 
         ' Process.Start goes through the shell by default, so the .jar opens through its file
         ' association. This lookup uses mode 201, and bt이체등록완료 uses 400.
-        Me.실행정보 = New ProcessStartInfo(Me.입력폴더 & "InternetBanking\JsonAldavelBot.jar", "-e" & "-m 201 -s " & Me.s입력폴더 & " -i " & Me.s결과폴더)
+        Me.실행정보 = New ProcessStartInfo(Me.입력폴더 & "InternetBanking\JsonAldavelBot.jar", "-e " & "-m 201 -s " & 인자따옴표(Me.s입력폴더) & " -i " & 인자따옴표(Me.s결과폴더))
 
         Me.실행정보.WorkingDirectory = Me.입력폴더 & "InternetBanking\"
         Me.실행정보.WindowStyle = ProcessWindowStyle.Hidden
 
         Me.실행프로세스 = New Process() '수행프로세스명에 메모리를 할당하고...
 
-        Process.Start(Me.실행정보) '프로세스명을 시작한다.
+        Me.실행프로세스 = Process.Start(Me.실행정보) '프로세스명을 시작한다.
 
         Me.pb시디.Visible = True
         ' tm결과찾기 now ticks every 1000 ms until a result is handled or the time limit passes.
@@ -621,6 +621,7 @@ Public Class DeskTeltaDex10
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Me.pb시디.Visible = False
             Me.tm결과찾기.Enabled = False
+            If Me.실행프로세스 IsNot Nothing Then Me.실행프로세스.Dispose()
 
             MsgBox("인터넷뱅킹의 응답이 없어" & vbCrLf & _
                           "조회3 종료", MsgBoxStyle.OkOnly)
@@ -635,7 +636,7 @@ Public Class DeskTeltaDex10
         End Try
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
 
-        Me.실행프로세스.Dispose()
+        If Me.실행프로세스 IsNot Nothing Then Me.실행프로세스.Dispose()
 
         Me.tm결과찾기.Enabled = False
 
@@ -710,7 +711,7 @@ Public Class DeskTeltaDex10
             ss += "'4' : '" & util.drLEFT(util.STRT(Me.fpS.Cells(i, fpu.pos("받는통장메모", True, True)).Text, " ", ""), 10) & "',"
             ss += "'5' : '" & util.drLEFT(util.STRT(Me.fpS.Cells(i, fpu.pos("내통장메모", True, True)).Text, " ", ""), 10) & "',}ㆍ"
         Next
-        ss = util.drLEFT(ss, ss.Length - 3)
+        If ss.Length > 0 Then ss = util.drLEFT(ss, ss.Length - 1)
 
         s신형식 = "" & Me.입력파일 & "" & Me.출력폴더 & "" & Me.출력파일 & "" & Me.데이터베이스명 & "'" & ss & ""
 
@@ -720,14 +721,14 @@ Public Class DeskTeltaDex10
         file2.WriteLine(s신형식)
         file2.Close()
 
-        Me.실행정보 = New ProcessStartInfo(Me.입력폴더 & "InternetBanking\JsonAldavelBot.jar", "-e" & "-m 400 -s " & Me.s입력폴더 & " -i " & Me.s결과폴더)
+        Me.실행정보 = New ProcessStartInfo(Me.입력폴더 & "InternetBanking\JsonAldavelBot.jar", "-e " & "-m 400 -s " & 인자따옴표(Me.s입력폴더) & " -i " & 인자따옴표(Me.s결과폴더))
 
         Me.실행정보.WorkingDirectory = Me.입력폴더 & "InternetBanking\"
         Me.실행정보.WindowStyle = ProcessWindowStyle.Hidden
 
         Me.실행프로세스 = New Process() '수행프로세스명에 메모리를 할당하고...
 
-        Process.Start(Me.실행정보) '프로세스명을 시작한다.
+        Me.실행프로세스 = Process.Start(Me.실행정보) '프로세스명을 시작한다.
 
         Me.pb시디.Visible = True
         Me.tm결과찾기.Enabled = True
@@ -793,4 +794,9 @@ Public Class DeskTeltaDex10
         Dim i As Integer = fpS.ActiveRowIndex
         fpS.RemoveRows(i, 1)
     End Sub
+
+    Private Function 인자따옴표(ByVal s As String) As String
+        If s.EndsWith("\") Then s &= "\"
+        Return """" & s & """"
+    End Function
 End Class
