@@ -37,7 +37,7 @@ Partial Public Class DeskTeltaDex
         ' Both picker values are formatted the same way and joined into one WHERE fragment that is
         ' appended after the year and type conditions.
         sW = SJ_GRWH & Format(Me.dt1.Value, ERP_GRAEKCHO) & SJ_UPS & SJ_GROB & Format(Me.dt2.Value, ERP_GRAEKCHO) & SJ_UPS & XYTALLY_WH
-        sSQLSTR = "SELECT MAX(" & XPGURAEGB & ") FROM " & " WHERE  YY=" & cYY(Today.Year) & XYAND_NL & SJGR_IDGUBUN & XYEQL & SJGR_ID_GURAEGM & XYAND_NL & SJGR_IDGUBUN1 & XYEQL & _
+        sSQLSTR = "SELECT MAX(" & XPGURAEGB & ") FROM " & sGRBOGI & " WHERE  YY=" & cYY(Today.Year) & XYAND_NL & SJGR_IDGUBUN & XYEQL & SJGR_ID_GURAEGM & XYAND_NL & SJGR_IDGUBUN1 & XYEQL & _
             SJGR_ID_GURAE_SUINUM & XYAND_NL & sW
         dt = New OleDbDataAdapter(sSQLSTR, dbConn)
         DS = New DataTable
@@ -211,7 +211,7 @@ Partial Public Class DeskTeltaDex
     ''' Reads the clicked row of fpS, not fp가수금S, and uses the SJ_ID_GURAE column as the lookup key.
     ''' </summary>
     Private Sub fp_CellClick(ByVal a As Object, ByVal b As CellClickEventArgs) Handles fp.CellClick
-        Dim DSC As OleDbConnection
+        Dim DSC As OleDbConnection = Nothing
         Dim c, d As Integer
         Dim rn As Integer = b.Row
         Dim v, BA, GRW As String
@@ -250,6 +250,8 @@ Partial Public Class DeskTeltaDex
             Catch ex As Exception
                 ' The red error text replaces the green copy message set above.
                 Me.lb안내.Text = XYErr + ex.Message : Me.lb안내.ForeColor = Color.Red
+            Finally
+                If DSC IsNot Nothing Then DSC.Close()
             End Try
         End If
     End Sub
