@@ -15,7 +15,8 @@ Partial Public Class DeskTeltaDex
     ''' </summary>
     Private Function etw() As Integer
         ' The one connection serves the load, the grid pass and the save; the Catch after the load
-        ' closes it on that failure, and the Finally after da.Update closes it otherwise.
+        ' closes it on that failure, the Catch around the grid pass closes it on a failure there,
+        ' and the Finally after da.Update closes it otherwise.
         Dim conn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
 
         Dim da As OleDbDataAdapter
@@ -92,6 +93,7 @@ Partial Public Class DeskTeltaDex
         ' kinds feed the totals. Example: a stored row with tot21 100 and a third field of 0, a
         ' stored row with tot21 50 and a third field of 20, and an unmatched row with tot21 30
         ' give totVat 180, totPanVat 130, totPanAmt 50, lngremain 2 and lngWWW 1.
+        Try
         For i = 0 To fpS.RowCount - 1
             '------------------------------------------------------------------------------------------------
             estKey = fpS.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607672), True, True)).Text + fpS.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607680), True, True)).Text + fpS.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607688), True, True)).Text
@@ -188,6 +190,10 @@ Partial Public Class DeskTeltaDex
 
             End If
         Next i
+        Catch ee As Exception
+            conn.Close()
+            Throw
+        End Try
 
         Try
             ' Update sends one insert per Added row through the builder's commands in row order.
