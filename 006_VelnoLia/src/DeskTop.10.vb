@@ -128,7 +128,7 @@ Partial Public Class DeskTop
                     End If
                     Fp계산서S.Cells(RZ, gve.pos("총액", True, True)).Text = TRG(NullToNum(.Item("TXPRPICGUM")), xxPICGUM)
                     Fp계산서S.Cells(RZ, gve.pos("미수액", True, True)).Text = TRG(NullToNum(.Item("SLCUANT")), xxPICGUM)
-                    Fp계산서S.Cells(RZ, gve.pos("수금액", True, True)).Text = TRG(NullToNum(.Item("TXPRPICGUM")) + NullToNum(.Item("TXPRPICGUM")), xxPICGUM)
+                    Fp계산서S.Cells(RZ, gve.pos("수금액", True, True)).Text = TRG(NullToNum(.Item("TXPRPICGUM")) - NullToNum(.Item("SLCUANT")), xxPICGUM)
                     Fp계산서S.Cells(RZ, gve.pos("매입거래처", True, True)).Text = NullToStr(.Item("SCPCESRV"))
                     Fp계산서S.Cells(RZ, gve.pos("매입자품목", True, True)).Text = NullToStr(.Item("SCITEM"))
                     Fp계산서S.Cells(RZ, gve.pos("문서종류", True, True)).Text = NullToStr(.Item("TXGDRG"))
