@@ -92,9 +92,9 @@ Partial Public Class DeskTop
             ' util.UNION_ALL_전표, whose result becomes the query.
             SADEOK = util.UNION_ALL_전표(config.x서버시계.Year, config.svSTARTYEAR, SADEOK, -1)
 
-            ' The outermost SELECT applies TOP with its own ascending ORDER BY on 정렬번호3, so at
-            ' most 1000 rows return, in ascending 정렬번호3 order.
-            SADEOK = " SELECT TOP " & F최대읽기건수 & " * FROM ( SELECT * FROM ( " & SADEOK & " ) " & "X정렬1 ORDER BY 정렬번호3 DESC ) X정렬2 ORDER BY 정렬번호3"
+            ' The inner SELECT applies TOP with a descending ORDER BY on 정렬번호3, so at most the
+            ' latest 1000 rows return, put back in ascending 정렬번호3 order by the outer SELECT.
+            SADEOK = " SELECT * FROM ( SELECT TOP " & F최대읽기건수 & " * FROM ( " & SADEOK & " ) " & "X정렬1 ORDER BY 정렬번호3 DESC ) X정렬2 ORDER BY 정렬번호3"
             ' The SQL is logged with a timestamp before it runs, so a failing query can be found
             ' in the report.
             util.F에러리포트(Format(Now, "yyyy.MM.dd hh:mm:ss") & vbTab & " >> " & SADEOK, GL_runTitle, False)
@@ -335,11 +335,11 @@ Partial Public Class DeskTop
 
         f.MinimizeBox = False
         f.ShowDialog()
-        ' Only an OK result disposes the form and reruns sub거래처조회 with the edited customer's key.
+        ' Only an OK result reruns sub거래처조회 with the edited customer's key.
         If f.DialogResult = Windows.Forms.DialogResult.OK Then
-            f.Dispose()
             Call sub거래처조회(I_선택거래처, "", "")
         End If
+        f.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
 
