@@ -24,6 +24,7 @@ Partial Public Class DeskTop
 		Dim dt입찰 As DataTable
 		Dim i As Integer
 		Dim cn입찰 As OleDb.OleDbConnection
+		Dim bOwnHost As Boolean = False
 
 		' With no rows, everything is cleared and the method exits before any connection is
 		' opened.
@@ -50,6 +51,7 @@ Partial Public Class DeskTop
 			cnHost = New OleDb.OleDbConnection(ConnStr)
 			F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "cnHost connection started in DeskTop.정보표시()", "DeskTop.정보표시()", False)
 			cnHost.Open()
+			bOwnHost = True
 		End If
 
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "거래처 in spreadsheet changed", "DeskTop.정보표시()", False)
@@ -109,13 +111,13 @@ Partial Public Class DeskTop
 				End If
 
 				' The "/" separator keeps sTmp non-blank, so a contact with no name and no phone
-				' still adds a "/" line.
+				' is recognised by sTmp trimming to just "/" and skipped.
 				sTmp = NullToStr(.Item("담당자1")) & "/" & NullToStr(.Item("휴대전화1"))
-				If sTmp.Trim <> "" Then tb거래처정보.Text = tb거래처정보.Text & vbCrLf & sTmp
+				If sTmp.Trim <> "/" Then tb거래처정보.Text = tb거래처정보.Text & vbCrLf & sTmp
 				sTmp = NullToStr(.Item("담당자2")) & "/" & NullToStr(.Item("휴대전화2"))
-				If sTmp.Trim <> "" Then tb거래처정보.Text = tb거래처정보.Text & vbCrLf & sTmp
+				If sTmp.Trim <> "/" Then tb거래처정보.Text = tb거래처정보.Text & vbCrLf & sTmp
 				sTmp = NullToStr(.Item("담당자3")) & "/" & NullToStr(.Item("휴대전화3"))
-				If sTmp.Trim <> "" Then tb거래처정보.Text = tb거래처정보.Text & vbCrLf & sTmp
+				If sTmp.Trim <> "/" Then tb거래처정보.Text = tb거래처정보.Text & vbCrLf & sTmp
 				sTmp = NullToStr(.Item("EMail1"))
 				If sTmp.Trim <> "" Then tb거래처정보.Text = tb거래처정보.Text & vbCrLf & sTmp
 				sTmp = NullToStr(.Item("EMail2"))
@@ -145,6 +147,8 @@ Partial Public Class DeskTop
 		Else
 			bt등급.Text = ""
 		End If
+		cn입찰.Close()
+		If bOwnHost Then cnHost.Close()
 
 		' Cursor and status text are reset only on this path, after every step above has finished.
 		Me.Cursor = Cursors.Arrow
