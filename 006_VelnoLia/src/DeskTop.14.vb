@@ -163,8 +163,8 @@ Partial Public Class DeskTop
             cmd.ExecuteNonQuery()
             HostConn.Close()
             cmd = Conn.CreateCommand
-            ' Removes the local notice for this year and ledger row, with 본사번호 taken from g선택유저코드.
-            cmd.CommandText = "Delete from 주사업장알림 where 회계=" & Chr(39) & cYY(x서버시계.Year) & Chr(39) & " and 본사번호=" & g선택유저코드 & " and 거래처코드=" & nCus
+            ' Removes the local notice for this year and ledger row, with 본사번호 taken from mPrice.
+            cmd.CommandText = "Delete from 주사업장알림 where 회계=" & Chr(39) & cYY(x서버시계.Year) & Chr(39) & " and 본사번호=" & mPrice & " and 거래처코드=" & nCus
             cmd.ExecuteNonQuery()
         ElseIf mPrice > 0 Then
             '  본사 트랜잭션의 적요 변경
@@ -290,7 +290,7 @@ Partial Public Class DeskTop
                 " and 분류 not between 1101 and 1122"
         Else
             f전표찾기.psql계정조건 = _
-                " and a.영업사원<>"
+                " and a.영업사원<>" & cfg영업고정코드
         End If
 
 
