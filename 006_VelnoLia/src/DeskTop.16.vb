@@ -50,11 +50,12 @@ Partial Public Class DeskTop
                 Exit Sub
             End If
 
-            Dim Mconn As New OleDb.OleDbConnection(ConnStr)
+            Using Mconn As New OleDb.OleDbConnection(ConnStr)
             Mconn.Open()
             '.업데이트가 시작함을 알려주자....실제 성공인지는 알수 없다.
             F작업로그기록(Mconn, "버전업데이트시작_" & VER_NO & "." & VER_NO_SUB, "시작", False, "", 0, "")
             Mconn.Close()
+            End Using
 
 
             If F업데이터다운로드() = False Then n메인폼.Cursor = Cursors.Arrow : Exit Sub
@@ -210,6 +211,7 @@ Partial Public Class DeskTop
         If f등록정보.vipAutokey > 0 Then
             Dim Merr As String = ""
             Dim ii As Boolean = UtilWebService.NoneQryHome("UPDATE CUSTOMERENO SET JPREGINFO_END2=" & Me.guq & " WHERE AUTOKEY=" & f등록정보.vipAutokey, Merr)
+            If ii = False Then MsgBox(Merr, MsgBoxStyle.Critical, "") : Exit Sub
 
             Fp거래처_Activate(Nothing)
         End If
