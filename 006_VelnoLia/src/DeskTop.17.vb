@@ -188,7 +188,7 @@ Partial Public Class DeskTop
         Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Str암호)
         Dim Str인코딩 As String = Convert.ToBase64String(bytes)
 
-        System.Diagnostics.Process.Start("iexplore", "http://eorder.example/ver20/gojs.ftp?code=" & Str인코딩)
+        System.Diagnostics.Process.Start("iexplore", "http://eorder.example/ver20/gojs.ftp?code=" & Web.HttpUtility.UrlEncode(Str인코딩))
 
     End Sub
 
