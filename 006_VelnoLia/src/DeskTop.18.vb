@@ -261,10 +261,10 @@ Partial Public Class DeskTop
 
             Dim 브라우저 As String = "iexplore.exe"
             Process.Start(브라우저, arg & _
-                           "&dunguid=" & 거래처명 & _
-                           "&dunaddr=" & 서비스신청 & _
-                           "&k1=" & key & _
-                           "&k2=" & term)
+                           "&dunguid=" & HttpUtility.UrlEncode(거래처명) & _
+                           "&dunaddr=" & HttpUtility.UrlEncode(서비스신청) & _
+                           "&k1=" & HttpUtility.UrlEncode(key) & _
+                           "&k2=" & HttpUtility.UrlEncode(term))
         End With
     End Sub
 
