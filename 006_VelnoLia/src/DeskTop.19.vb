@@ -46,7 +46,7 @@ Partial Public Class DeskTop
 "^준비서류배달_종업_현장별칭=" & drow("통신사") & " " & drow("요금제") &
 "^준비서류배달_종업_버전=" & config.short버전
 
-        Dim xml주소 As String = drow("확인주소")
+        Dim xml주소 As String = drow("확인주소").ToString()
 
         Dim xml서식 As String = drow("서식지") & "^준비서류배달_종업_할인코드=" & drow("할인코드") & "^준비서류배달_종업_개통번호=" & drow("개통번호")
 
