@@ -50,6 +50,7 @@ Partial Public Class DeskTop
         Dim daR As OleDb.OleDbDataAdapter
         Dim conn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         conn.Open()
+        Try
 
 
         Dim dt As New DataTable
@@ -188,9 +189,9 @@ Partial Public Class DeskTop
                 sQuery += " OR 홈페이지 LIKE '%" & strN & "%'" & vbCrLf
                 sQuery += " OR 주소 LIKE '%" & strN & "%'" & vbCrLf
                 sQuery += " OR 계산서주소 LIKE '%" & strN & "%'" & vbCrLf
-                ' This condition sits outside the parentheses, so rows whose 글번호 equals nUid are
+                ' This condition sits inside the parentheses, so rows whose 글번호 equals nUid are
                 ' matched next to the text conditions; with nUid 0 the test is against 글번호 0.
-                sQuery += ")" & vbCrLf & " OR 글번호 = " & CStr(nUid)
+                sQuery += " OR 글번호 = " & CStr(nUid) & ")" & vbCrLf
 
             End If
 
@@ -253,7 +254,7 @@ Partial Public Class DeskTop
                     util.NullToStr(.Item("주소"))
 
                 Fp거래처S.Cells(iR, guz.pos("계산서사업자명", True, True)).Text =
-                    .Item("계산서사업자명")
+                    util.NullToStr(.Item("계산서사업자명"))
 
             End With
         Next iR
@@ -307,7 +308,9 @@ Partial Public Class DeskTop
             lb선택거래처.Text = "☆신규 거래처"
         End If
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
 
