@@ -42,6 +42,7 @@ Partial Public Class DeskTop
         F에러리포트(Format(Now, "yyyy-MM-dd HH:mm:ss.FFF") & "-START", "초기화", False)
 
         HostConn.Open()
+        Try
 
         Dim DT As New DataTable
 
@@ -91,6 +92,8 @@ Partial Public Class DeskTop
                 F에러리포트(Format(Now, "yyyy-MM-dd HH:mm:ss.FFF") & "-거래처조건 " & cmd.CommandText, "초기화", False)
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("사업자번호", STRT(m거래처조건, "", ""))
+                cmd.Connection = HostConn
+                cmd.CommandType = CommandType.StoredProcedure
                 M = New OleDbDataAdapter(cmd)
                 DT = New DataTable
                 M.Fill(DT)
@@ -159,7 +162,7 @@ Partial Public Class DeskTop
             r = DT.DefaultView(i)
             l = CInt(NullToNum(r("거래처코드")))
             ' The code column shows 미등록 for rows whose customer code is null or 0.
-            Fp거래처S.Cells(i, guz.pos("코드", True, True)).Text = StrIF(l = 0, "미등록", "")
+            Fp거래처S.Cells(i, guz.pos("코드", True, True)).Text = StrIF(l = 0, "미등록", CStr(l))
             Fp거래처S.Cells(i, guz.pos("거래처", True, True)).Text = CStr(r("거래처명"))  '거래처명
             Fp거래처S.Cells(i, guz.pos("거래처그룹", True, True)).Text = NullToStr(r("거래처그룹")) '거래처그룹
             Fp거래처S.Cells(i, guz.pos("그룹", True, True)).Text = NullToStr(r("그룹")) '소속그룹
@@ -172,7 +175,7 @@ Partial Public Class DeskTop
             Fp거래처S.Cells(i, guz.pos("대표자", True, True)).Text = NullToStr(r("대표자")) '대표자
             Fp거래처S.Cells(i, guz.pos("전화번호", True, True)).Text = NullToStr(r("전화번호")) '전화번호
             Fp거래처S.Cells(i, guz.pos("주소1", True, True)).Text = NullToStr(r("주소1")) '주소1
-            Fp거래처S.Cells(i, guz.pos("전자우편", True, True)).Text = CStr(r("전자우편"))  '전자우편
+            Fp거래처S.Cells(i, guz.pos("전자우편", True, True)).Text = NullToStr(r("전자우편"))  '전자우편
         Next i
 
         If Fp거래처S.RowCount > 0 Then
@@ -216,6 +219,9 @@ Partial Public Class DeskTop
         End If
         HostConn.Close()
         F에러리포트(Format(Now, "yyyy-MM-dd HH:mm:ss.FFF") & "-END", "초기화", False)
+        Finally
+            HostConn.Close()
+        End Try
     End Sub
 
     ''' <summary>특수업종 정보를 DB에서 읽기</summary>
