@@ -48,9 +48,12 @@ Partial Public Class DeskTop
         Dim 등급값 As Integer
         Dim 등급 As String
         Dim 버전 As String
+        Dim 연결생성 As Boolean = False
         '=============================================================================
+        Try
         If conn Is Nothing Then
             conn = New OleDbConnection(HostConnStr)
+            연결생성 = True
             conn.Open()
         End If
 
@@ -136,7 +139,7 @@ Partial Public Class DeskTop
         cmd = conn.CreateCommand()
         If cfg영업고정코드 > 0 Then
             cmd.CommandText = GetStr(709672) & util.DTOC4(x서버시계, False) & GetStr(709774) & m영업자 & GetStr(709808)
-            util.F에러리포트(sql, GetStr(709814), False)
+            util.F에러리포트(cmd.CommandText, GetStr(709814), False)
             m오늘건수 = CInt(cmd.ExecuteScalar())
             gb검색.Text = m영업자 & GetStr(709848) & m영업건수 & GetStr(709870) & m오늘건수
         End If
@@ -298,6 +301,9 @@ Partial Public Class DeskTop
             사업번호 & GetStr(712350) & 담당자
         util.F에러리포트(GetStr(712358), GetStr(712404), False)
         '==============================================================
+        Finally
+            If 연결생성 AndAlso conn IsNot Nothing Then conn.Dispose()
+        End Try
     End Sub
 
 End Class
