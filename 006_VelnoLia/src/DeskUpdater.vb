@@ -34,7 +34,7 @@ Public Class DeskUpdater
         bt구버전롤백.Text = bt구버전롤백.Text & Chr(10) & util.STRT(sWriteVER롤백, 0, "")
         fps.Cells(1, 0).Text = "조회를 통해 확인 가능한 " & util.STRT(config.VER_NO, 1, "") & "버전"
         fps.Cells(2, 0).Text = "<백업>실행 당시 조회된 " & util.STRT(config.VER_NO롤백, 1, "") & "버전"
-        fps.Cells(4, 1).Text = "체크 주기(초단위)"
+        fps.Cells(4, 0).Text = "체크 주기(초단위)"
         fps.Cells(5, 0).Text = "CDN 서버에서 조회된 " & util.STRT(config.VER_NO, 1, "") & "버전"
 
         Dim sclinetext As String = util.cfgRead("120S_EDTM_INFO_VAL", "", "")
@@ -67,27 +67,27 @@ Public Class DeskUpdater
             snVER_NO롤백_SUB = dv(0).Item("NUM1")
         End If
         dv.RowFilter = "GBN='ANG' and NUM=2"
-        If dv.Count > 0 Then
+        If dv.Count > 0 AndAlso Not tb업제품군.Modified Then
             tb업제품군.Text = dv(0).Item("DATA1")
         End If
         dv.RowFilter = "GBN='LOOP' and SEQ='A'"
-        If dv.Count > 0 Then
+        If dv.Count > 0 AndAlso Not tb백업확장자.Modified Then
             tb백업확장자.Text = dv(0).Item("DATA1")
         End If
         dv.RowFilter = "GBN='LOOP' and SEQ='B'"
-        If dv.Count > 0 Then
+        If dv.Count > 0 AndAlso Not tb업데이트주기.Modified Then
             tb업데이트주기.Text = dv(0).Item("DATA1")
         End If
         dv.RowFilter = "GBN='GKTAX'"
-        If dv.Count > 0 Then
+        If dv.Count > 0 AndAlso Not tb전자계산서중지.Modified Then
             tb전자계산서중지.Text = dv(0).Item("DATA1")
         End If
         dv.RowFilter = "GBN='TCNS'"
-        If dv.Count > 0 Then
+        If dv.Count > 0 AndAlso Not tb클라우드정지.Modified Then
             tb클라우드정지.Text = dv(0).Item("DATA1")
         End If
         dv.RowFilter = "GBN='120S_EDTM'"
-        If dv.Count > 0 Then
+        If dv.Count > 0 AndAlso Not tb클라우드서비스점검안내.Modified Then
             tb클라우드서비스점검안내.Text = dv(0).Item("DATA1")
         End If
         dv = Nothing
@@ -151,6 +151,7 @@ Public Class DeskUpdater
             Exit Sub
         End Try
         If Not File.Exists(config.XDIR & "DrNet.exe") Then
+            Me.Cursor = Cursors.Arrow
             MsgBox(config.XDIR & "DrNet.exe" & "파일 다운로드 실패", MsgBoxStyle.Critical, "DrNet.exe")
             Exit Sub
         End If
@@ -165,11 +166,11 @@ Public Class DeskUpdater
             ftp.UploadFile(config.XDIR & "DrNet.exe")
             sFiles = ftp.GetFileList("DrNet*.update")
             If sFiles.Length > 0 Then
-                ftp.RenameFile("DrNet.exe.update", "DrNet_" & config.x가상시계.ToString("yyyyMMdd") & "_" & Format(config.x가상시계, "hhmmss") & ".bak")
-                ftp.RenameFile("DrNet.exe", "DrNet.exe.update")
+                ftp.RenameFile("DrNet.exe.update", "DrNet_" & config.x가상시계.ToString("yyyyMMdd") & "_" & Format(config.x가상시계, "HHmmss") & ".bak")
             End If
+            ftp.RenameFile("DrNet.exe", "DrNet.exe.update")
 
-            Dim cn As New OleDb.OleDbConnection(config.HostConnStr)
+            Using cn As New OleDb.OleDbConnection(config.HostConnStr)
             cn.Open()
             cmd = cn.CreateCommand
             cmd.CommandText = "update srcin@drnetsrc set date3=sysdate where gbn='COM' and seq=?"
@@ -179,7 +180,7 @@ Public Class DeskUpdater
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("?", CStr(config.VER_NO_SUB))
             cmd.ExecuteNonQuery()
-            cn.Close()
+            End Using
             소스정보표시()
             Me.Cursor = Cursors.Arrow
             MsgBox("DR.NET (주)가나다시스템에서 제공한 최신버전으로 업데이트 하였습니다.", MsgBoxStyle.Information, "update")
@@ -211,7 +212,7 @@ Public Class DeskUpdater
         End If
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim cn As New OleDb.OleDbConnection(config.HostConnStr)
+            Using cn As New OleDb.OleDbConnection(config.HostConnStr)
             cn.Open()
             Dim cmd As OleDb.OleDbCommand = cn.CreateCommand
             cmd.CommandText = "update srcin@drnetsrc set date3=sysdate where gbn='COM' and seq=?"
@@ -221,7 +222,7 @@ Public Class DeskUpdater
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("?", CStr(config.VER_NO롤백_SUB))
             cmd.ExecuteNonQuery()
-            cn.Close()
+            End Using
             File.Copy(config.XDIR & sDnNAME, config.XDIR & "DrNet.exe", True)
             Dim ftp As New k_FTP()
             ftp.ChangeDirectory("updater")
@@ -259,7 +260,9 @@ Public Class DeskUpdater
 
             Dim lOK As Boolean = UtilWebService.NoneQryHome(s명령, "")
             If lOK Then MsgBox(tb업제품군.Text, MsgBoxStyle.Information, "요청에 의해 업데이트 됩니다.")
+            If lOK Then tb업제품군.Modified = False
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -269,7 +272,9 @@ Public Class DeskUpdater
 
             Dim lOK As Boolean = UtilWebService.NoneQryHome(s명령, "")
             If lOK Then MsgBox(tb백업확장자.Text, MsgBoxStyle.Information, "요청에 의해 업데이트 됩니다.")
+            If lOK Then tb백업확장자.Modified = False
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -283,7 +288,9 @@ Public Class DeskUpdater
 
             Dim lOK As Boolean = UtilWebService.NoneQryHome(s명령, "")
             If lOK Then MsgBox(tb업데이트주기.Text, MsgBoxStyle.Information, "요청에 의해 업데이트 됩니다.")
+            If lOK Then tb업데이트주기.Modified = False
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -293,7 +300,9 @@ Public Class DeskUpdater
 
             Dim lOK As Boolean = UtilWebService.NoneQryHome(s명령, "")
             If lOK Then MsgBox(tb전자계산서중지.Text, MsgBoxStyle.Information, "요청에 의해 업데이트 됩니다.")
+            If lOK Then tb전자계산서중지.Modified = False
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -303,7 +312,9 @@ Public Class DeskUpdater
 
             Dim lOK As Boolean = UtilWebService.NoneQryHome(s명령, "")
             If lOK Then MsgBox(tb클라우드정지.Text, MsgBoxStyle.Information, "요청에 의해 업데이트 됩니다.")
+            If lOK Then tb클라우드정지.Modified = False
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -313,7 +324,9 @@ Public Class DeskUpdater
 
             Dim lOK As Boolean = UtilWebService.NoneQryHome(s명령, "")
             If lOK Then MsgBox(tb클라우드서비스점검안내.Text, MsgBoxStyle.Information, "요청에 의해 업데이트 됩니다.")
+            If lOK Then tb클라우드서비스점검안내.Modified = False
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
