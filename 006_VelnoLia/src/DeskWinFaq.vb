@@ -63,7 +63,8 @@ Public Class DeskWinFaq
                        {"등록번호", "", ""},
                        {"환자명", "", ""},
                        {"회원번호", "", ""},
-                        {"조회수", "90", ""}}
+                        {"조회수", "90", ""},
+                       {"생일", "", ""}}
         spread.spEXTEND = New String(-1, -1) {}
         spread.fp정의(False, True)
 
@@ -159,7 +160,7 @@ Public Class DeskWinFaq
             For i = 0 To dtDoctorWinHelp.Rows.Count - 1
                 With dtDoctorWinHelp.Rows(i)
                     fpS.Cells(i, spread.pos("등록번호", True, True)).Text = TRA(.Item("FAQ_ID"), "0000000", "-", -1, -1)
-                    fpS.Cells(i, spread.pos("이름", True, True)).Text = .Item("QUESTIONER")
+                    fpS.Cells(i, spread.pos("환자명", True, True)).Text = .Item("QUESTIONER")
                     fpS.Cells(i, spread.pos("회원번호", True, True)).Text = .Item("MOBILE")
                     fpS.Cells(i, spread.pos("생일", True, True)).Text = DTOC4(.Item("BONEN_DATE"), False)
                     fpS.Cells(i, spread.pos("조회수", True, True)).Text = TRA(.Item("HIT"), "", "", -1, -1)
@@ -239,7 +240,7 @@ Public Class DeskWinFaq
         등록번호 = fpS.Cells(r, spread.pos("등록번호", True, True)).Text
         회원번호 = fpS.Cells(r, spread.pos("회원번호", True, True)).Text
         환자명 = fpS.Cells(r, spread.pos("환자명", True, True)).Text
-        번호 = fpS.Cells(r, spread.pos("no", True, True)).Text
+        번호 = CInt(drVAL(fpS.Cells(r, spread.pos("no", True, True)).Text, True))
         Dim tmp As QNAhelp = New QNAhelp
         tmp.url = "http://qna.example/" & cid
         tmp.Show()
@@ -284,7 +285,7 @@ Public Class DeskWinFaq
                     fpS.RowCount = fpS.RowCount + 1
                     r = fpS.RowCount - 1
                     fpS.Cells(r, spread.pos("등록번호", True, True)).Text = TRA(.Item("FAQ_ID"), "0000000", "-", -1, -1)
-                    fpS.Cells(r, spread.pos("이름", True, True)).Text = .Item("QUESTIONER")
+                    fpS.Cells(r, spread.pos("환자명", True, True)).Text = .Item("QUESTIONER")
                     fpS.Cells(r, spread.pos("회원번호", True, True)).Text = .Item("MOBILE")
                     fpS.Cells(r, spread.pos("생일", True, True)).Text = DTOC4(.Item("BONEN_DATE"), False)
                     fpS.Cells(r, spread.pos("조회수", True, True)).Text = TRA(.Item("HIT"), "", "", -1, -1)
@@ -326,7 +327,7 @@ Public Class DeskWinFaq
             s = lstPart.Cells(r, 1).Text
             ' Single quotes are doubled for the filter syntax, so an area named O'Neil becomes
             ' 'O''Neil'.
-            gv_Data.RowFilter = "AREA = '" & s.Replace("'", "''") & "'"
+            gv_Data.RowFilter = "ISNULL(AREA, '') = '" & s.Replace("'", "''") & "'"
         End If
         With fpS
             .RowCount = 0
@@ -334,7 +335,7 @@ Public Class DeskWinFaq
             For i = 0 To gv_Data.Count - 1
                 With gv_Data(i)
                     fpS.Cells(i, spread.pos("등록번호", True, True)).Text = TRA(.Item("FAQ_ID"), "0000000", "-", -1, -1)
-                    fpS.Cells(i, spread.pos("이름", True, True)).Text = .Item("QUESTIONER")
+                    fpS.Cells(i, spread.pos("환자명", True, True)).Text = .Item("QUESTIONER")
                     fpS.Cells(i, spread.pos("회원번호", True, True)).Text = .Item("MOBILE")
                     fpS.Cells(i, spread.pos("생일", True, True)).Text = DTOC4(.Item("BONEN_DATE"), False)
                     fpS.Cells(i, spread.pos("조회수", True, True)).Text = TRA(.Item("HIT"), "", "", -1, -1)
