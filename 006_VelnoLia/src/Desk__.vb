@@ -63,8 +63,8 @@ Partial Public Class Desk용지주문관리
         '================================================================
         If ibj = 0 Then
             ' Rebuilds the totals from the line lists when none are stored. The block returns
-            ' False in both outcomes, so the steps below run only on a call where ibj was already
-            ' nonzero.
+            ' False only when the rebuilt total is still zero; otherwise the steps below run with
+            ' the rebuilt totals.
             ibj = 0
             ibk = 0
 
@@ -79,9 +79,8 @@ Partial Public Class Desk용지주문관리
             If ibj = 0 Then
                 ' Set only when every row totalled to zero, for example all quantities 0.
                 ibm = "발행 금액 0원,발행 제외처리"
+                Return False
             End If
-
-            Return False
         End If
 
         ' Checks run in this order and only the first failure is reported.
@@ -123,16 +122,13 @@ Partial Public Class Desk용지주문관리
         ' Parameters are created before any values are assigned, so each later assignment by name
         ' finds an existing entry.
         oCmd.Parameters.Add("VAT거래처코드", OleDbType.VarChar, 255)
-        oCmd.Parameters.Add("VAT", OleDbType.Integer)
         oCmd.Parameters.Add("작성일자", OleDbType.VarChar, 10)
         oCmd.Parameters.Add("전표번호", OleDbType.Integer)
         oCmd.Parameters.Add("고객코드", OleDbType.Integer)
+        oCmd.Parameters.Add("영수청구", OleDbType.VarChar, 5)
         oCmd.Parameters.Add("공급가액", OleDbType.Decimal)
         oCmd.Parameters.Add("세액", OleDbType.Decimal)
-        oCmd.Parameters.Add("영수청구", OleDbType.VarChar, 5)
         oCmd.Parameters.Add("과세", OleDbType.VarChar, 5)
-        oCmd.Parameters.Add("발행사업자번호", OleDbType.VarChar, 13)
-        oCmd.Parameters.Add("등록", OleDbType.Integer)
         oCmd.Parameters.Add("상호", OleDbType.VarChar, 70)
         oCmd.Parameters.Add("성명", OleDbType.VarChar, 20)
         oCmd.Parameters.Add("업태", OleDbType.VarChar, 40)
@@ -150,12 +146,11 @@ Partial Public Class Desk용지주문관리
         oCmd.Parameters.Add("수표", OleDbType.VarChar, 255)
         oCmd.Parameters.Add("어음", OleDbType.VarChar, 255)
         oCmd.Parameters.Add("외상미수", OleDbType.VarChar, 255)
+        oCmd.Parameters.Add("발행사업자번호", OleDbType.VarChar, 13)
         oCmd.Parameters.Add("월", OleDbType.VarChar, 255)
-        oCmd.Parameters.Add("예비", OleDbType.VarChar, 255)
         ' Four line-item slots whose names are suffixed by PSTR(r), matching the numbered columns
         ' in the insert.
         For r = 1 To 4
-            oCmd.Parameters.Add("월" & PSTR(r), OleDbType.VarChar, 10)
             oCmd.Parameters.Add("품목" & PSTR(r), OleDbType.VarChar, 50)
             oCmd.Parameters.Add("규격" & PSTR(r), OleDbType.VarChar, 30)
             oCmd.Parameters.Add("수량" & PSTR(r), OleDbType.Decimal)
@@ -166,13 +161,24 @@ Partial Public Class Desk용지주문관리
         Next
         oCmd.Parameters.Add("발행상태", OleDbType.VarChar)
         oCmd.Parameters.Add("폐업신고일자", OleDbType.VarChar)
+        oCmd.Parameters.Add("등록", OleDbType.Integer)
         oCmd.Parameters.Add("발행여부", OleDbType.VarChar)
         oCmd.Parameters.Add("백마진", OleDbType.VarChar)
+        ' Entries below have no column in the insert and follow the bound ones, since the
+        ' provider binds parameters by position.
+        oCmd.Parameters.Add("VAT", OleDbType.Integer)
+        oCmd.Parameters.Add("예비", OleDbType.VarChar, 255)
+        For r = 1 To 4
+            oCmd.Parameters.Add("월" & PSTR(r), OleDbType.VarChar, 10)
+        Next
         oCmd.Parameters.Add("전산코드", OleDbType.VarChar, 255)
 
         ' Company number passed to sv공급자대체 for the three status fields below.
         sVAT = config.svCOMPNO
 
+        oCmd.Parameters("VAT거래처코드").Value = vat거래처코드
+        oCmd.Parameters("VAT").Value = ibd.VAT
+        oCmd.Parameters("전산코드").Value = ""
         oCmd.Parameters("작성일자").Value = ibd.입금일자4자리DOT
         oCmd.Parameters("전표번호").Value = ibd.dNo
         oCmd.Parameters("월").Value = ibd.입금일자4자리DOT
