@@ -174,8 +174,8 @@ Partial Public Class Desk특수업종
             ' Example: 순번 15, ID abc and an empty 공급자_비고 give "Gubun=대표&SeqNo=15&ID=abc".
             param = "Gubun=" & gubun대표 & "&SeqNo=" & k1 & "&ID=" & 아이디
 
-            ' Process.Start passes param as the argument string of the launched program.
-            Process.Start("http://service.example/KT/ReqSupplier.aspx", param)
+            ' Process.Start opens the page with param appended as its query string.
+            Process.Start("http://service.example/KT/ReqSupplier.aspx?" & param)
         End If
 
     End Sub
@@ -240,7 +240,7 @@ Partial Public Class Desk특수업종
         If MsgBox(MgtNo & " / " & biz & " / " & 아이디 & " 공급자 신청을 하시겠습니까?", MsgBoxStyle.YesNo, "전자계산서 공급자신청") = MsgBoxResult.Yes Then
             param = "Gubun=" & gubun대표 & "&SeqNo=" & k1 & "&ID=" & 아이디 & "&약칭=" & 약칭 & "&Etc=" & etc
 
-            Process.Start("http://service.example/KT/ReqSupplier.aspx", param)
+            Process.Start("http://service.example/KT/ReqSupplier.aspx?" & param)
 
             ' The list is reloaded as soon as the registration is launched, before it can have
             ' finished, so the message asks for another manual reload afterwards.
