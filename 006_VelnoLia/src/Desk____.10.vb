@@ -26,7 +26,7 @@ Partial Public Class Desk특수업종
         Dim s사업자번호 As String
 
         With FpS
-            n관리번호 = CInt(.Cells(nRow, jrw.pos("관리번호", True, True)).Text)
+            n관리번호 = CInt(util.drVAL(.Cells(nRow, jrw.pos("관리번호", True, True)).Text, True))
             s상호 = .Cells(nRow, jrw.pos("상호", True, True)).Text
             s사업자번호 = .Cells(nRow, jrw.pos("사업자번호", True, True)).Text
             ' The status cell's text goes through util.drVAL before CInt, and the result feeds the
@@ -77,6 +77,7 @@ Partial Public Class Desk특수업종
                     ' util.DTOC4. The first case takes dates before today, so the second case only
                     ' sees dates from today to ten days ahead. Later dates get no marker.
                     Select Case jrg
+                        Case ""
                         Case Is < util.DTOC4(config.x서버시계, False)
                             FpS세부.Cells(i, jrw.pos("퇴사자표시", True, True)).Text = "퇴사"
                             FpS세부.Cells(i, jrw.pos("퇴사자표시", True, True)).ForeColor = Color.White
@@ -130,7 +131,7 @@ Partial Public Class Desk특수업종
                     ' 미실시사유 is always cleared here, whatever the record holds.
                     FpS세부.Cells(i, jrw.pos("미실시사유", True, True)).Text = ""
 
-                    FpS세부.Cells(i, jrw.pos("교육비금액", True, True)).Text = CStr(.Item("교육비금액"))
+                    FpS세부.Cells(i, jrw.pos("교육비금액", True, True)).Text = CStr(util.NullToNum(.Item("교육비금액")))
 
                 End With
             Next
@@ -171,7 +172,7 @@ Partial Public Class Desk특수업종
         ' blocks 수정, 탈퇴 and 국세청전송조회 but leaves 가입 available.
         If util.drLEFT(s관리번호, 3) = "전문수" Then
             ctm전자대행가입.Enabled = False
-        ElseIf s관리번호 = "" Or util.drLEFT(s관리번호, 4) = "로園:" Then
+        ElseIf s관리번호 = "" Or util.drLEFT(s관리번호, 3) = "로園:" Then
             ctm전자대행수정.Enabled = False
             ctm전자대행탈퇴.Enabled = False
             ctm국세청전송조회.Enabled = False
