@@ -54,6 +54,8 @@ Partial Public Class Desk특수업종
             cn.Close()
         Catch ex As Exception
             MsgBox("SMS 데이터베이스에 연결할 수 없습니다.", MsgBoxStyle.Critical, "연결 오류")
+            cnSMS.Close()
+            cn.Close()
             SMS요금재정산 = False
             Exit Function
         End Try
@@ -100,6 +102,7 @@ Partial Public Class Desk특수업종
             Next
         Catch ex As Exception
             MsgBox("LMS 데이터베이스에 연결할 수 없습니다.", MsgBoxStyle.Critical, "연결 오류")
+            cnLMS.Close()
             SMS요금재정산 = False
             Exit Function
         End Try
@@ -210,7 +213,7 @@ Partial Public Class Desk특수업종
         cn3.Open()
         cmd3 = cn3.CreateCommand
 
-        ad1 = New OleDbDataAdapter("select auto_key,한미전자,사업자등록번호,전표금액 from 거래처 where 한미전자='Y'", cn3)
+        ad1 = New OleDbDataAdapter("select auto_key,한미전자,사업자등록번호,전표금액,소재지 from 거래처 where 한미전자='Y'", cn3)
         dt거래처 = New DataTable
         ad1.Fill(dt거래처)
 
@@ -222,7 +225,7 @@ Partial Public Class Desk특수업종
             ad1.Fill(dt매출세금)
             If dt매출세금.Rows.Count > 0 Then
                 ' DataView.Find later searches this sort column.
-                dt매출세금.DefaultView.Sort = "매출금액 desc"
+                dt매출세금.DefaultView.Sort = "소재지"
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "구식계산서")
@@ -233,7 +236,7 @@ Partial Public Class Desk특수업종
         Try
             ad1.Fill(dt매입세금)
             If dt매입세금.Rows.Count > 0 Then
-                dt매입세금.DefaultView.Sort = "매입금액 desc"
+                dt매입세금.DefaultView.Sort = "소재지"
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "신식계산서")
@@ -247,8 +250,8 @@ Partial Public Class Desk특수업종
             ' total.
             s전표금액 = CType(NullToNum(rw("전표금액")), Integer)
             n전표금액 = CType(NullToNum(rw("전표금액")), Integer)
-            ' The lookup key is the value of the 한미전자 column.
-            s소재지 = NullToStr(rw("한미전자"))
+            ' The lookup key is the value of the 소재지 column.
+            s소재지 = NullToStr(rw("소재지"))
             s사업자등록번호 = NullToStr(rw("사업자등록번호"))
             n수정금액 = 0
             ' Rows with a blank key are skipped. They are neither updated nor counted.
@@ -308,6 +311,10 @@ Partial Public Class Desk특수업종
         Next
         ' The count is the number of 사업장 rows read. It is 0 if the fill failed.
         Call F메신저처리(s소재지, xID, "사업장수정", "건수=" & dt2.DefaultView.Count & "건 수정", "", "", False, False, False, True, False, "", "", "")
+
+        cn.Close()
+        cn2.Close()
+        cn3.Close()
 
         Me.Cursor = Cursors.Arrow
 
