@@ -278,6 +278,8 @@ Partial Public Class Desk특수업종
             Catch exp As Exception
                 ' A failed insert is only reported; the expiry saved above stays changed.
                 MsgBox(exp.Message + "입력에 문제가 있습니다.")
+            Finally
+                ConnHost.Dispose()
             End Try
 
             ' Flag tells the client service list to reload its data.
