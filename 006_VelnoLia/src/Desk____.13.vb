@@ -62,7 +62,6 @@ Partial Public Class Desk특수업종
                 cmd = newConn.CreateCommand
                 ' OLE DB binds parameters by position, not by name, so the order of these Add
                 ' calls must match the placeholder order in the command text.
-                cmd.Parameters.Add("@fields_number", OleDbType.Integer)
                 cmd.Parameters.Add("@fields_company_no", OleDbType.Integer)
                 cmd.Parameters.Add("@fields_date", OleDbType.VarChar, 8)
                 cmd.Parameters.Add("@fields_user_no", OleDbType.Integer)    '------------입면체크 
@@ -80,6 +79,7 @@ Partial Public Class Desk특수업종
                 cmd.Parameters.Add("@fields_amount", OleDbType.Decimal)
                 cmd.Parameters.Add("@fields_memo2", OleDbType.VarChar, 255)
                 cmd.Parameters.Add("@fields_order_no", OleDbType.Integer)
+                cmd.Parameters.Add("@fields_number", OleDbType.Integer)
 
                 cmd.Parameters("@fields_number").Value = 번호
                 cmd.Parameters("@fields_company_no").Value = 0
@@ -197,7 +197,6 @@ Partial Public Class Desk특수업종
                 ts.Dispose()
 
                 cmd = newConn.CreateCommand
-                cmd.Parameters.Add("@fields_number", OleDbType.Integer)
                 cmd.Parameters.Add("@fields_company_no", OleDbType.Integer)
                 cmd.Parameters.Add("@fields_date", OleDbType.VarChar, 8)
                 cmd.Parameters.Add("@fields_user_no", OleDbType.Integer)    '------------입면체크 
@@ -215,6 +214,7 @@ Partial Public Class Desk특수업종
                 cmd.Parameters.Add("@fields_amount", OleDbType.Decimal)
                 cmd.Parameters.Add("@fields_memo2", OleDbType.VarChar, 255)
                 cmd.Parameters.Add("@fields_order_no", OleDbType.Integer)
+                cmd.Parameters.Add("@fields_number", OleDbType.Integer)
 
                 cmd.Parameters("@fields_number").Value = 번호
                 cmd.Parameters("@fields_company_no").Value = 0
