@@ -91,6 +91,9 @@ Partial Public Class Desk특수업종
         ' The single added row is sent as an insert; an exception here ends the method before the
         ' history record is written.
         daA.Update(ddA)
+        dsA.Dispose()
+        daA.Dispose()
+        ConnA.Dispose()
 
         Dim Conn As OleDbConnection
         Dim Cmd As OleDbCommand
@@ -158,7 +161,7 @@ Partial Public Class Desk특수업종
         "입력값8, " & _
         "입력값9, " & _
         "입력값10 " & _
-        ") VALUES (" & util.REPL("?", 15) & ")"
+        ") VALUES (" & util.REPL("?,", 15) & "?)"
         ' An insert failure only shows the message; the category row already saved stays, and the
         ' refresh below still runs.
         Try
@@ -166,6 +169,9 @@ Partial Public Class Desk특수업종
         Catch ex As Exception
             MsgBox(ex.Message & Chr(13) & Chr(10) & Chr(13) & Chr(10))
         End Try
+        Cmd.Dispose()
+        Conn.Close()
+        Conn.Dispose()
         ' The flag is set whether or not the history insert succeeded.
         config.x서비스_거래처REFRESH = True
         Call jsd("")
