@@ -175,8 +175,8 @@ Partial Public Class Desk교육관리
         Next
 
 
-        ' Hides the whole range from the "사업자번호" position through the last column.
-        fpS.Columns(hjd.pos("사업자번호", True, True), fpS.Columns.Count - 1).Visible = False
+        ' Hides the "사업자번호" column.
+        fpS.Columns(hjd.pos("사업자번호", True, True)).Visible = False
 
     End Sub
     '
@@ -222,13 +222,13 @@ Partial Public Class Desk교육관리
         Dim v As String
 
         ' The three modes are tried in order: the search text is matched against 거래처코드 (newest
-        ' receipt first), the schedule text against 사업자번호, or else the date picker against 접수일자.
+        ' receipt first), the schedule text against 교육일정, or else the date picker against 접수일자.
         If s검색 <> "" Then
             v = s검색
             s = "Select * From 교육관리 Where 거래처코드 = ? And 교육장소 = ? Order By 접수일자 Desc"
         ElseIf s일정 <> "" Then
             v = s일정
-            s = "Select * From 교육관리 Where 사업자번호 = ? And 교육장소 = ? Order By 거래처코드 Desc"
+            s = "Select * From 교육관리 Where 교육일정 = ? And 교육장소 = ? Order By 거래처코드 Desc"
         Else
             v = DTOC4(dt검색.Value, False)
             s = "Select * From 교육관리 Where 접수일자 = ? And 교육장소 = ? Order By 거래처코드 Desc"
@@ -276,8 +276,8 @@ Partial Public Class Desk교육관리
                 fpS.Cells(i, hjd.pos("거래명세서", True, True)).Text = StrIF(SUBS(ss, 1, 1) = "1", "*", "")
                 fpS.Cells(i, hjd.pos("세금계산서", True, True)).Text = StrIF(SUBS(ss, 2, 1) = "1", "*", "")
                 fpS.Cells(i, hjd.pos("기초회계", True, True)).Text = StrIF(SUBS(ss, 3, 1) = "1", "*", "")
-                fpS.Cells(i, hjd.pos("교육인원", True, True)).Text = NullToStr(.Item("교육인원"))
-                fpS.Cells(i, hjd.pos("하드인원", True, True)).Text = NullToStr(.Item("하드인원"))
+                fpS.Cells(i, hjd.pos("총 교육인원", True, True)).Text = NullToStr(.Item("교육인원"))
+                fpS.Cells(i, hjd.pos("하드사용인원", True, True)).Text = NullToStr(.Item("하드인원"))
                 fpS.Cells(i, hjd.pos("입금액", True, True)).Text = NullToNum(.Item("입금액"))
                 fpS.Cells(i, hjd.pos("관리번호", True, True)).Text = CStr(.Item("관리번호"))
 
