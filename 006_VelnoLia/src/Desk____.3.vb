@@ -182,10 +182,10 @@ Partial Public Class Desk교육관리
         gb검색.Enabled = False
         fp.Enabled = False
 
-        ' Selects the application-date item whose first 8 characters equal the chosen schedule
-        ' text.
+        ' Selects the application-date item whose first 10 characters equal the date part of the
+        ' chosen schedule text.
         For i = 0 To cb교육신청일.Items.Count - 1
-            If cb교육일정.Text = util.drLEFT(cb교육신청일.Items(i), 8) Then
+            If util.drLEFT(cb교육일정.Text, 10) = util.drLEFT(cb교육신청일.Items(i), 10) Then
                 cb교육신청일.SelectedIndex = i
                 Exit For
             End If
