@@ -64,8 +64,9 @@ Public Class Desk통화복사
     ''' place.
     ''' </summary>
     Private Sub 통화상태읽기()
+        Dim conn As OleDb.OleDbConnection = Nothing
         Try
-            Dim dtRes As DataTable, conn As OleDb.OleDbConnection
+            Dim dtRes As DataTable
             conn = New OleDb.OleDbConnection(config.ConnStr) : conn.Open()
             Dim dada As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("SELECT dr내선 FROM dr사원 WHERE dr사번='" + ConditionClass.drUserNum + "'", conn)
             dtRes = New DataTable() : dada.Fill(dtRes)
@@ -80,10 +81,11 @@ Public Class Desk통화복사
 
             ' The first column is read as seconds and the second as today's call count for SK
             ' rows.
-            dada = New OleDb.OleDbDataAdapter("Select IsNull(TimeDiff(second, cast(RegTime as Datetime),getdate()),0), count(*)  from dr통화상태 where cDay" + cYY(Now.Year) + "='20" + DTOC(Now, False, 0) + "' and DrType='SK'", conn)
+            dada = New OleDb.OleDbDataAdapter("Select IsNull(Sum(TimeDiff(second, cast(RegTime as Datetime),getdate())),0), count(*)  from dr통화상태 where cDay" + cYY(Now.Year) + "='20" + DTOC(Now, False, 0) + "' and DrType='SK'", conn)
             dtRes = New DataTable() : dada.Fill(dtRes)
             conn.Close()
 
+            Me.Invoke(New MethodInvoker(Sub()
             If dtRes.Rows.Count > 0 Then
                 Dim nSecond As Long = dtRes.Rows(0)(0)
                 Dim nHour As Integer, nMinutue As Integer
@@ -129,8 +131,11 @@ Public Class Desk통화복사
                 bt내선들(i).ForeColor = ColorFromString(drSPLIT(nday, "♡", 0, 1000)(1))
                 bt내선들(i).BackColor = ColorFromString(drSPLIT(nday, "♡", 0, 1000)(2))
             Next
+            End Sub))
 
         Catch ex As Exception
+        Finally
+            If conn IsNot Nothing Then conn.Close()
         End Try
     End Sub
 #End Region
@@ -141,13 +146,14 @@ Public Class Desk통화복사
         If thr통화상태 IsNot Nothing Then thr통화상태.Abort()
         If thr보조 IsNot Nothing Then thr보조.Abort()
 
-        ' The layout is height (4), width (4), top (5) and left (5), 18 characters in all,
-        ' matching the offsets Load reads back.
+        ' The layout is height (4), width (4), top (5) and left (5), 18 characters matching the
+        ' offsets Load reads back, followed by the rest Load kept in str위치나머지.
         Dim nlst As String = ""
         nlst += drSTR(Height, 4)
         nlst += drSTR(Width, 4)
         nlst += drSTR(Top, 5)
         nlst += drSTR(Left, 5)
+        nlst += str위치나머지
         If str위치 <> nlst Then cfg(strCfg파일, nlst)
     End Sub
 
