@@ -31,7 +31,7 @@ Partial Public Class Desk특수업종
             End If
 
             If ck유효기간.Checked Then c0 &= " AND 종료일자 >= '" & DTOC4(x서버시계, False) & "'"
-            If ck기간.Checked Then c0 &= " AND " & DTOC4(dt1.Value, False) & " <= 종료일자 AND " & DTOC4(dt2.Value, False) & " >= 종료일자 "
+            If ck기간.Checked Then c0 &= " AND '" & DTOC4(dt1.Value, False) & "' <= 종료일자 AND '" & DTOC4(dt2.Value, False) & "' >= 종료일자 "
 
             If ck업종.Checked Then c0 &= " AND 특수업종관리_ = " & (cb특수업종.SelectedIndex + 1)
 
@@ -52,7 +52,7 @@ Partial Public Class Desk특수업종
             If d0.Rows.Count < 2000 Then
                 For i = 0 To d0.Rows.Count - 1
 
-                    a6 &= NullToNum(d0.Rows(i)("번호_")) & ","
+                    a6 &= NullToNum(d0.Rows(i)("고객번호_")) & ","
 
                 Next
 
@@ -122,7 +122,7 @@ Partial Public Class Desk특수업종
                     FpS.Cells(i, jrw.pos("사업자구분코드", True, True)).Text = NullToStr(d0.Rows(i)("사업자구분코드_"))
 
                     FpS.Cells(i, jrw.pos("우편번호", True, True)).Text = NullToNum(d0.Rows(i)("우편번호_"))
-                    FpS.Cells(i, jrw.pos("주소1", True, True)).Text = NullToNum(d0.Rows(i)("주소1_"))
+                    FpS.Cells(i, jrw.pos("주소1", True, True)).Text = NullToStr(d0.Rows(i)("주소1_"))
                     FpS.Cells(i, jrw.pos("주소2", True, True)).Text = NullToStr(d0.Rows(i)("주소2_"))
                     FpS.Cells(i, jrw.pos("전화번호", True, True)).Text = NullToStr(d0.Rows(i)("전화번호_"))
                     FpS.Cells(i, jrw.pos("팩스번호", True, True)).Text = NullToNum(d0.Rows(i)("팩스번호_"))
