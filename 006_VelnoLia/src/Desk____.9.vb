@@ -151,6 +151,7 @@ Partial Public Class Desk특수업종
             Catch exc
                 MsgBox(exc.Message + " : 이력에 INSERT 오류발생")
             End Try
+            cn_화물접수.Close()
             x서비스_거래처REFRESH = True
 
             dsp("")
