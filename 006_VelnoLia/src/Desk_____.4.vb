@@ -212,8 +212,15 @@ Partial Public Class Desk통화관리창
 
         ' F신규번호 issues the new sheet number on the already open connection for the server date;
         ' the helper is disposed, but the connection stays open for the insert.
-        Dim ix As Integer = TIOSHEET.F신규번호(conDB, DTOC(x서버시계, False, 0), "", "", True)
-        TIOSHEET.Dispose()
+        Dim ix As Integer
+        Try
+            ix = TIOSHEET.F신규번호(conDB, DTOC(x서버시계, False, 0), "", "", True)
+        Catch
+            conDB.Close()
+            Throw
+        Finally
+            TIOSHEET.Dispose()
+        End Try
         cmdDB = conDB.CreateCommand
         cmdDB.Parameters.Add("@TIOsheet", OleDb.OleDbType.Integer).Value = ix
         cmdDB.Parameters.Add("@TIOdeal", OleDb.OleDbType.Integer).Value = 0
