@@ -266,7 +266,7 @@ Partial Public Class Desk통화관리창
             Conn내부 = Conn
         End If
         ' Stays True while settings are rebuilt and is cleared only at the end. If reading fails,
-        ' the early Exit Sub leaves it True and skips recomputing the limits and button groups.
+        ' it is cleared and the error goes to the caller without recomputing the limits and button groups.
         j_bln_환경세팅변경 = True
         Dim lst버튼 As List(Of Button)
         Dim str연수조건 As String
@@ -303,7 +303,8 @@ Partial Public Class Desk통화관리창
 
 
         Catch ex As Exception
-            Exit Sub
+            j_bln_환경세팅변경 = False
+            Throw
         Finally
             If Conn Is Nothing Then
                 Conn내부.Close()
@@ -396,8 +397,8 @@ Partial Public Class Desk통화관리창
     End Sub
 
     ''' <summary>
-    ''' Requires the password. A reload error is shown in a message box, yet the summary below still
-    ''' appears using whatever values the fields hold.
+    ''' Requires the password. A reload error is shown in a message box, and the summary below is
+    ''' then not shown.
     ''' </summary>
     Private Sub 내선전화새로고침ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm동작환경.Click
         If (F암호호출() = False) Then Exit Sub
@@ -408,6 +409,7 @@ Partial Public Class Desk통화관리창
             Call F환경초기화(conn)
         Catch ex As Exception
             MsgBox(ex.Message, , "메신저오류")
+            Exit Sub
         Finally
             conn.Close()
         End Try
