@@ -52,7 +52,7 @@ Public Class Desk직원게시판
     ''' Ids already recorded for a balloon alert. The list is kept across refreshes, so an id that
     ''' is already in it does not raise an alert again.
     ''' </summary>
-    Dim 회원정보 As ArrayList
+    Dim 회원정보 As New ArrayList
 
     Private ds게시판 As fp유틸
     ''' <summary>
@@ -259,7 +259,7 @@ Public Class Desk직원게시판
             ' With ids, the query has no TOP limit. It returns every notice whose 끝 is today or
             ' later plus the listed ids, sorted by 활기 and then 시작, newest first.
             Query게시판 = "SELECT * FROM TBA부품공지 WHERE (구분='공지' AND 끝>=Format(NOW, 'YYYYMMDD'))" & _
-                "OR (부품공지.id In (" & 자리표시 & ")) Order By 활기 DESC, 시작 DESC, 1 DESC"
+                "OR (id In (" & 자리표시 & ")) Order By 활기 DESC, 시작 DESC, 1 DESC"
         Else
             ' Without ids, only notices are read, capped at xROW_COUNT rows.
             Query게시판 = "SELECT TOP " & CStr(xROW_COUNT) & " * FROM TBA부품공지 WHERE 구분 IN ('공지') AND 끝>=Format(NOW, 'YYYYMMDD') Order By 활기 Desc, 시작 Desc, 1 DESC"
@@ -321,7 +321,7 @@ Public Class Desk직원게시판
 
             End If
         Catch ex As Exception
-            fpS.RowCount = x공지.Rows.Count
+            If x공지 IsNot Nothing Then fpS.RowCount = x공지.Rows.Count
 
             MsgBox(ex.Message)
             Return
@@ -352,7 +352,7 @@ Public Class Desk직원게시판
         Dim i표시줄 As Integer = 0
 
 
-        x공지.DefaultView.RowFilter = "구분<>'공지' Or 시작<=Format(NOW, 'YYYYMMDD')"
+        x공지.DefaultView.RowFilter = "구분<>'공지' Or 시작<='" & Format(Now, "yyyyMMdd") & "'"
 
         ' Drops every old row first, so each load starts from freshly created rows.
         fpS.RowCount = 0
@@ -362,7 +362,7 @@ Public Class Desk직원게시판
             Dim xDV As DataRowView = x공지.DefaultView(ix)
             구분번호 = xDV("id")
             ' Titles with the [직게] or [공지] prefix are shown in light grey whatever their 활기.
-            If drLEFT(xDV("제목"), 5) = "[직게]" Or drLEFT(xDV("제목"), 4) = "[공지]" Then
+            If drLEFT(xDV("제목"), 4) = "[직게]" Or drLEFT(xDV("제목"), 4) = "[공지]" Then
                 fpS.Cells(i표시줄, ds게시판.pos("제목", True, True)).ForeColor = Color.LightGray
             ElseIf NullToNum(xDV("활기")) = 0 Then
                 If drLEFT(xDV("제목"), 3) = "[승]" Then
@@ -391,7 +391,7 @@ Public Class Desk직원게시판
                 ' For entries with a non-zero 활기, titles starting with [직게]~ that do not contain
                 ' "[직게]~를 완료" get imsi_font. They raise a balloon once, when their 구분번호 equals
                 ' xID.
-                If drLEFT(xDV("제목"), 6) = "[직게]~" And drAT("[직게]~를 완료", xDV("제목"), False) = 0 Then
+                If drLEFT(xDV("제목"), 5) = "[직게]~" And drAT("[직게]~를 완료", xDV("제목"), False) = 0 Then
                     fpS.Cells(i표시줄, ds게시판.pos("제목", True, True)).Font = imsi_font
                     fpS.Cells(i표시줄, ds게시판.pos("제목", True, True)).Font = imsi_font
                     If 회원정보.IndexOf(구분번호) = -1 Then
@@ -421,7 +421,7 @@ Public Class Desk직원게시판
 
         ' This filter is the negation of the first, so notices that have not started yet appear
         ' here rather than in the main grid.
-        x공지.DefaultView.RowFilter = "구분='공지' and 시작>Format(NOW, 'YYYYMMDD')"
+        x공지.DefaultView.RowFilter = "구분='공지' and 시작>'" & Format(Now, "yyyyMMdd") & "'"
         FP공지사항S.RowCount = 0
         FP공지사항S.RowCount = x공지.DefaultView.Count
 
