@@ -345,8 +345,11 @@ Partial Public Class Desk용지주문관리
         ' A connection is opened only for F테이블순위번호쿼리 and closed right after it.
         Dim con As New OleDbConnection(HostConnStr)
         con.Open()
-        F테이블순위번호쿼리(con, -1)
-        con.Close()
+        Try
+            F테이블순위번호쿼리(con, -1)
+        Finally
+            con.Close()
+        End Try
     End Sub
 
     ''' <summary>
