@@ -15,6 +15,7 @@ Partial Public Class Desk용지주문관리
         Dim 계좌번호2 As String = STRT(read거래처정보("795152").ToUpper, "795160", "")
         Dim 계좌번호3 As String = STRT(read거래처정보("795166").ToUpper, "795176", "")
         계좌번호2 = drLEFT(F순상호(계좌번호2), 3)
+        계좌번호3 = drLEFT(F순상호(계좌번호3), 3)
         str거래처계좌번호 = drLEFT(F순상호(str거래처계좌번호), 3)
 
         ' If the first account is empty, the second prefix stands in for it in both the pattern
