@@ -103,10 +103,11 @@ Partial Public Class Desk용지주문관리
             F에러리포트("recordSearch :" & ex.Message, "Query", False)
         End Try
 
-        ' An empty result clears the grid but leaves hzv untouched, so a later load is still
-        ' compared against the last drawn table.
+        ' An empty result clears the grid and makes the empty table the baseline, so a later load
+        ' is compared against what the grid now shows.
         If hzw.Rows.Count = 0 Then
             fpS.RowCount = 0
+            hzv = hzw.Copy
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -206,12 +207,12 @@ Partial Public Class Desk용지주문관리
                     금액소계 += 1
                     요청있음 = True
                     ' This scans every row for the first one whose sendDate equals this row's
-                    ' print_state and whose 주문상태 is non-empty and not 맞춤제작-미승인, and puts that 주문상태
+                    ' sendDate and whose 주문상태 is non-empty and not 맞춤제작-미승인, and puts that 주문상태
                     ' into iar.
                     For j = 0 To hzw.DefaultView.Count - 1
                         Dim drj As DataRowView
                         drj = hzw.DefaultView.Item(j)
-                        If (iaj = NullToStr(drj.Item("sendDate"))) Then
+                        If (iai = NullToStr(drj.Item("sendDate"))) Then
                             If (NullToStr(drj.Item("주문상태"))) <> "맞춤제작-미승인" _
                                 AndAlso NullToStr(drj.Item("주문상태")) <> "" Then
                                 iar = "주문내역:" & NullToStr(drj.Item("주문상태")) & "<"
