@@ -186,6 +186,8 @@ Partial Public Class Desk용지주문관리
         ' colours 분류1. Clearing the font here matters because only the ± branch assigns iad.
         Dim 배경色 As Boolean = util.drAT("별표", ian, False) > 0
         fpS.Cells(i, ibq.pos("분류1", True, True)).Font = Nothing
+        fpS.Cells(i, ibq.pos("현재업무", True, True)).BackColor = Color.White
+        fpS.Cells(i, ibq.pos("현재업무", True, True)).ForeColor = Color.Black
         If 배경色 Or (util.drAT("별표", ian, False) > 0 AndAlso util.drAT("배경변경", iao, False) > 0) Or
           (util.drAT("별표", ian, False) > 0 AndAlso util.drAT("배경변경", iao, False) > 0) Then
             fpS.Cells(i, ibq.pos("분류1", True, True)).BackColor = Color.Green
@@ -232,17 +234,25 @@ Partial Public Class Desk용지주문관리
             fpS.Cells(i, ibq.pos("현재업무", True, True)).ForeColor = Color.Black
 
         End If
-        ' A negative iaf marks 생산처리성명 red-orange. This step has no else branch.
+        ' A negative iaf marks 생산처리성명 red-orange. Other values restore the inherited colours.
         If iaf < 0 Then
             fpS.Cells(i, ibq.pos("생산처리성명", True, True)).BackColor = ColorTranslator.FromHtml("#FF3104")
             fpS.Cells(i, ibq.pos("생산처리성명", True, True)).ForeColor = Color.Black
+        Else
+            fpS.Cells(i, ibq.pos("생산처리성명", True, True)).BackColor = Color.Empty
+            fpS.Cells(i, ibq.pos("생산처리성명", True, True)).ForeColor = Color.Empty
         End If
         ' Parses the formatted amount back from the cell text, and paints it yellow at or above
         ' 247500.
         If util.drVAL(fpS.Cells(i, ibq.pos("입금액", True, True)).Text, True) >= 247500 Then
             fpS.Cells(i, ibq.pos("입금액", True, True)).ForeColor = Color.Yellow
+        Else
+            fpS.Cells(i, ibq.pos("입금액", True, True)).ForeColor = Color.Empty
         End If
 
+        fpS.Cells(i, ibq.pos("출고처", True, True)).BackColor = Color.Empty
+        fpS.Cells(i, ibq.pos("출고처", True, True)).ForeColor = Color.Empty
+        fpS.Cells(i, ibq.pos("제외자", True, True)).ForeColor = Color.Empty
         ' 출고처 gets black-on-white only when all three flags are set.
         If ibd.is입금여부 And ibd.is용지승인여부 And ibd.is계산서발행여부 Then
             fpS.Cells(i, ibq.pos("출고처", True, True)).BackColor = Color.White
