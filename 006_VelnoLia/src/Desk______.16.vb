@@ -20,9 +20,9 @@ Partial Public Class Desk용지주문관리
     ''' </summary>
     Sub MemoAUpdate(ByVal ARow As Integer)
         iam = fpS.Cells(ARow, ibq.pos("", True, True)).Text
-        iae = CInt(fpS.Cells(ARow, ibq.pos("", True, True)).Text)
         ' When the cell text is not numeric, the method stops before any connection is opened.
         If Not IsNumeric(iam) Then Exit Sub
+        iae = CInt(fpS.Cells(ARow, ibq.pos("", True, True)).Text)
 
         Dim adp As OleDbDataAdapter
         Dim Dt As DataTable
