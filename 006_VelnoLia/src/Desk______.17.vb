@@ -259,7 +259,7 @@ Partial Public Class Desk용지주문관리
 
                 ' A blank or whitespace-only 답변 shows an empty box; otherwise the box gets the
                 ' stored 답변 text as it is, the same string ibd decoded.
-                If .Item("답변").Trim = "" Then
+                If util.NullToStr(.Item("답변")).Trim = "" Then
                     tb답변.Text = ""
 
                 Else
@@ -275,43 +275,46 @@ Partial Public Class Desk용지주문관리
         ' Mapping data comes from config.ConnStr, a different connection string from the
         ' HostConnStr used for order messages.
         Conn주문접수 = New OleDbConnection(config.ConnStr)
-        Conn주문접수.Open()
+        Try
+            Conn주문접수.Open()
 
 
-        ' The mapping lookup runs only when the trimmed 수신처 is exactly 12 characters; for any
-        ' other length the 대한양면 cell keeps whatever colours it had.
-        If Len(Trim(iak)) = 12 Then
-            ' TOP 1 with ORDER BY 작업순서 picks the row with the lowest 작업순서. A check_yn starting
-            ' with "N" colours the cell orange, any other value red, both with white text; no
-            ' mapping row gives white with black text.
-            sql = "SELECT TOP 1 check_yn FROM mapping_tb WHERE kt_gijunrn=? ORDER BY 작업순서"
+            ' The mapping lookup runs only when the trimmed 수신처 is exactly 12 characters; for any
+            ' other length the 대한양면 cell keeps whatever colours it had.
+            If Len(Trim(iak)) = 12 Then
+                ' TOP 1 with ORDER BY 작업순서 picks the row with the lowest 작업순서. A check_yn starting
+                ' with "N" colours the cell orange, any other value red, both with white text; no
+                ' mapping row gives white with black text.
+                sql = "SELECT TOP 1 check_yn FROM mapping_tb WHERE kt_gijunrn=? ORDER BY 작업순서"
 
-            da = New OleDbDataAdapter(sql, Conn주문접수)
-            da.SelectCommand.Parameters.AddWithValue("@kt_gijunrn", iak)
+                da = New OleDbDataAdapter(sql, Conn주문접수)
+                da.SelectCommand.Parameters.AddWithValue("@kt_gijunrn", iak)
 
-            dt매핑 = New DataTable()
+                dt매핑 = New DataTable()
 
-            da.Fill(dt매핑)
+                da.Fill(dt매핑)
 
-            If dt매핑.Rows.Count > 0 Then
-                If util.drLEFT(CStr(dt매핑.Rows(0).Item("check_yn")), 1) = "N" Then
-                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.Orange
+                If dt매핑.Rows.Count > 0 Then
+                    If util.drLEFT(CStr(dt매핑.Rows(0).Item("check_yn")), 1) = "N" Then
+                        fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.Orange
+                    Else
+                        fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.Red
+                    End If
+                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).ForeColor = Color.White
                 Else
-                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.Red
+                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.White
+                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).ForeColor = Color.Black
                 End If
-                fpS.Cells(crow, ibq.pos("대한양면", True, True)).ForeColor = Color.White
-            Else
-                fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.White
-                fpS.Cells(crow, ibq.pos("대한양면", True, True)).ForeColor = Color.Black
             End If
-        End If
 
-        ' iem must run while Conn주문접수 is still open, since it is closed right after.
-        iem(Msn2Conn, Conn주문접수, fpS.ActiveRowIndex, fpS.ActiveColumnIndex)
+            ' iem must run while Conn주문접수 is still open, since it is closed right after.
+            iem(Msn2Conn, Conn주문접수, fpS.ActiveRowIndex, fpS.ActiveColumnIndex)
 
-        Conn주문접수.Close()
+        Finally
+            Conn주문접수.Close()
 
-        Me.Cursor = Cursors.Arrow
+            Me.Cursor = Cursors.Arrow
+        End Try
 
     End Sub
 
