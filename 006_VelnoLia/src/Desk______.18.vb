@@ -38,6 +38,7 @@ Partial Public Class Desk용지주문관리
 
         If fpS.IsSelected(iR, 0) = False Then
             SIGN("제일 첫번째컬럼=상호에서[커서]클릭해주세요!!!", 2, , True, False, True)
+            Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
 
@@ -255,16 +256,18 @@ Partial Public Class Desk용지주문관리
                 ' 1,024-byte file fills indexes 0 to 1023.
                 ReDim byteData(fStream.Length - 1)
                 fStream.Read(byteData, 0, fStream.Length)
+                sRead.Close()
 
-                Dim connDB As New OleDbConnection(HostConnStr)
-                connDB.Open()
-                Dim strQuery As String
-                strQuery = "UPDATE ms문의 SET 이미지 = ? WHERE 일련번호=" & iae
+                Using connDB As New OleDbConnection(HostConnStr)
+                    connDB.Open()
+                    Dim strQuery As String
+                    strQuery = "UPDATE ms문의 SET 이미지 = ? WHERE 일련번호=" & iae
 
-                Dim cmdExecute As New OleDbCommand(strQuery, connDB)
-                cmdExecute.Parameters.Add("@Image", OleDbType.Binary, fStream.Length).Value = byteData
-                cmdExecute.ExecuteNonQuery()
-                connDB.Close()
+                    Dim cmdExecute As New OleDbCommand(strQuery, connDB)
+                    cmdExecute.Parameters.Add("@Image", OleDbType.Binary, byteData.Length).Value = byteData
+                    cmdExecute.ExecuteNonQuery()
+                    connDB.Close()
+                End Using
 
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
@@ -293,7 +296,7 @@ Partial Public Class Desk용지주문관리
 
 
             Dim cmdExecute As New OleDbCommand(strQuery, connDB)
-            Dim imgData As Byte() = cmdExecute.ExecuteScalar
+            Dim imgData As Byte() = TryCast(cmdExecute.ExecuteScalar, Byte())
             connDB.Close()
             Dim img As Image = Nothing
             If imgData Is Nothing Then
@@ -303,6 +306,7 @@ Partial Public Class Desk용지주문관리
 
                 Using ms As New System.IO.MemoryStream(imgData, 0, imgData.Length)
                     ms.Write(imgData, 0, imgData.Length)
+                    ms.Position = 0
                     img = Image.FromStream(ms, True)
                 End Using
             End If
@@ -316,7 +320,7 @@ Partial Public Class Desk용지주문관리
             Dim p = New Process()
             p.StartInfo.UseShellExecute = True
             p.StartInfo.FileName = "mspaint.exe"
-            p.StartInfo.Arguments = Environment.SystemDirectory & "\" & IMG변환
+            p.StartInfo.Arguments = IMG변환
             p.Start()
 
         Catch ex As Exception
@@ -453,9 +457,9 @@ Partial Public Class Desk용지주문관리
         End Select
 
 
-        ' This check matches five characters without the angle brackets, unlike the check in
+        ' This check matches the six-character bracketed marker, like the check in
         ' 거래처연결.
-        If DrLEFT(fpS.Cells(iR, ibq.pos("문의내용", True)).Text, 5) = "예약접수" Then
+        If DrLEFT(fpS.Cells(iR, ibq.pos("문의내용", True)).Text, 6) = "《예약접수》" Then
 
             icc(iR)
             If oConn.State <> ConnectionState.Open Then oConn.Open()
