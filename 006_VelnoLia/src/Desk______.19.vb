@@ -42,7 +42,7 @@ Partial Public Class Desk용지주문관리
         ElseIf drAT존재(s질문, "[d]") Then
             Return ""
         End If
-        If drAT존재(s질문, "[d]") Then
+        If drAT존재(s질문, "[a]") Then
             Return "[a]수정요청[/a] 수 체크 더이상 진행할수 없음."
         End If
         If drAT존재(s질문, "[e]", "[/e]") Then
@@ -137,50 +137,53 @@ Partial Public Class Desk용지주문관리
         End If
 
         ConnHost = New OleDbConnection(Config.HostConnStr)
-        ConnHost.Open()
+        Try
+            ConnHost.Open()
 
-        For ir As Int32 = 0 To fpS.RowCount - 1 Step 1
+            For ir As Int32 = 0 To fpS.RowCount - 1 Step 1
 
-            If fpS.Cells(ir, ibq.pos("입금관리", True, True)).Text = "-" Then
+                If fpS.Cells(ir, ibq.pos("입금관리", True, True)).Text = "-" Then
 
-                ' The 매체코드 cell text serves as the 입금일자 key. For example, "1203" builds the query
-                ' "Select * From [용지주문고객] Where 입금일자=1203".
-                i입금일자 = fpS.Cells(ir, ibq.pos("매체코드", True, True)).Text
+                    ' The 매체코드 cell text serves as the 입금일자 key. For example, "1203" builds the query
+                    ' "Select * From [용지주문고객] Where 입금일자=1203".
+                    i입금일자 = fpS.Cells(ir, ibq.pos("매체코드", True, True)).Text
 
-                sSQL = "Select * From [용지주문고객] Where 입금일자=" & i입금일자
-                DataAdp = New OleDbDataAdapter(sSQL, ConnHost)
-                ' The command builder makes an UPDATE from this single-table SELECT, so
-                ' DataAdp.Update can write the changed FWD1 back.
-                cmdBuild = New OleDbCommandBuilder(DataAdp)
-                TitDataSet = New DataTable
-                DataAdp.Fill(TitDataSet)
+                    sSQL = "Select * From [용지주문고객] Where 입금일자=" & i입금일자
+                    DataAdp = New OleDbDataAdapter(sSQL, ConnHost)
+                    ' The command builder makes an UPDATE from this single-table SELECT, so
+                    ' DataAdp.Update can write the changed FWD1 back.
+                    cmdBuild = New OleDbCommandBuilder(DataAdp)
+                    TitDataSet = New DataTable
+                    DataAdp.Fill(TitDataSet)
 
-                ' Only the first matching row is changed. If nothing matches, hzs stays set and
-                ' the next leave event tries again.
-                If TitDataSet.Rows.Count > 0 Then
-                    With TitDataSet.Rows(0)
+                    ' Only the first matching row is changed. If nothing matches, hzs stays set and
+                    ' the next leave event tries again.
+                    If TitDataSet.Rows.Count > 0 Then
+                        With TitDataSet.Rows(0)
 
-                        iau = NullToStr(.Item("FWD1"))
+                            iau = NullToStr(.Item("FWD1"))
 
-                        ' Decoding the stored text first means every field not overwritten below
-                        ' keeps its stored value in the re-encoded FWD1.
-                        ibd.Decoding(iau)
-                        ibd.예금주 = fpS.Cells(ir, ibq.pos("예금주", True, True)).Text
-                        ibd.입금일자4자리DOT = fpS.Cells(ir, ibq.pos("입금일자4자리DOT", True, True)).Text
-                        ibd.입금액 = drVAL(fpS.Cells(ir, ibq.pos("입금액", True, True)).Text, True)
-                        .Item("FWD1") = ibd.Encoding()
-                        DataAdp.Update(TitDataSet)
-                    End With
-                    ' The loop does not test hzs, so later "-" rows are still written in the same
-                    ' pass. icp runs after each write on the open connection.
-                    hzs = False
-                    icp(ConnHost)
+                            ' Decoding the stored text first means every field not overwritten below
+                            ' keeps its stored value in the re-encoded FWD1.
+                            ibd.Decoding(iau)
+                            ibd.예금주 = fpS.Cells(ir, ibq.pos("예금주", True, True)).Text
+                            ibd.입금일자4자리DOT = fpS.Cells(ir, ibq.pos("입금일자4자리DOT", True, True)).Text
+                            ibd.입금액 = drVAL(fpS.Cells(ir, ibq.pos("입금액", True, True)).Text, True)
+                            .Item("FWD1") = ibd.Encoding()
+                            DataAdp.Update(TitDataSet)
+                        End With
+                        ' The loop does not test hzs, so later "-" rows are still written in the same
+                        ' pass. icp runs after each write on the open connection.
+                        hzs = False
+                        icp(ConnHost)
+                    End If
+
                 End If
+            Next
 
-            End If
-        Next
-
-        ConnHost.Close()
+        Finally
+            ConnHost.Close()
+        End Try
 
     End Sub
     Private Sub fp_EditChange(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.EditChange
@@ -346,8 +349,8 @@ Partial Public Class Desk용지주문관리
                 Else
                     fpAIS.Cells(3, 2).Text = GG.tb우편번호2.Text
                 End If
-                GG.Dispose()
             End If
+            GG.Dispose()
 
             ' This test runs whether or not the dialog returned OK. Any non-blank postal code in
             ' the cell switches the caption to "주문발송".
@@ -365,8 +368,9 @@ Partial Public Class Desk용지주문관리
             xbr = New XBROW("[품]절해제", False, iab(0), "")
             ' Cancelling the XBROW dialog ends the click. Otherwise row 0, columns 0 to 2 of
             ' retArr are taken, and a first value such as "0" also stops here.
-            If xbr.ShowDialog() <> DialogResult.OK Then Exit Sub
+            If xbr.ShowDialog() <> DialogResult.OK Then xbr.Dispose() : Exit Sub
             strGuBun = New String() {xbr.retArr(0, 0), xbr.retArr(0, 1), xbr.retArr(0, 2)}
+            xbr.Dispose()
             If CDbl(strGuBun(0)) <= 0 Then Exit Sub
 
             Conn거래처 = New OleDbConnection(Config.ConnStr)
