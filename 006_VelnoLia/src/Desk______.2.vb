@@ -252,9 +252,8 @@ Partial Public Class Desk서비스메신저
         dt1.Format = DateTimePickerFormat.Custom
         '문자열 포맷 지정
         dt1.CustomFormat = 교체(131912)
-        ' Auto refresh is on in normal mode and off in assistant mode, because it follows the
-        ' Visible setting made earlier.
-        ck자동갱신.Checked = ck자동갱신.Visible
+        ' Auto refresh is on in normal mode and off in assistant mode.
+        ck자동갱신.Checked = Not is보조창모드
 
         ' cb고정답변 gets its own QNA배열 result, requested separately from the one stored in hrk.
         cb단답형.DataSource = cl.QNA단답형DB(False, 116)
