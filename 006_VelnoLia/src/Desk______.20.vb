@@ -349,7 +349,7 @@ Partial Public Class Desk용지주문관리
 
         sql = "SELECT 약어 FROM DR_약어 WHERE " & _
                "거래처=? AND 계정구분=? AND " & _
-               "ISNULL(DR_약어.출력물,'1')<>'0' AND DR_약어.일자<'" & util.DTOC(config.x서버시계.AddMonths(-6), False, 0) & "' ORDER BY 일자 DESC"
+               "ISNULL(DR_약어.출력물,'1')<>'0' AND DR_약어.일자>='" & util.DTOC(config.x서버시계.AddMonths(-6), False, 0) & "' ORDER BY 일자 DESC"
 
         ad = New OleDbDataAdapter(sql, cn1)
         ad.SelectCommand.Parameters.AddWithValue("?", read거래처정보("거래처"))
@@ -577,7 +577,7 @@ Partial Public Class Desk용지주문관리
         If ibd.V고객코드 > 0 Then fpAIS.Cells(1, 5).Text = ibd.V고객코드
 
         ' With a customer code, that 거래처 row is read. For orders starting with one of the two
-        ' 6-character prefixes, the stored values replace left rows 0–3. 표식 = 0 chooses 전체담당자,
+        ' bracketed prefixes, the stored values replace left rows 0–3. 표식 = 0 chooses 전체담당자,
         ' otherwise 표식전체담당, as the replacement for the memo and str거래처.
         If ibd.고객코드 > 0 Then
             fpAIS.Cells(1, 2).Text = ibd.고객코드
@@ -587,7 +587,7 @@ Partial Public Class Desk용지주문관리
             ad = New OleDbDataAdapter(sql, cn2)
             dt = New DataTable : ad.Fill(dt)
 
-            If dt.Rows.Count > 0 And (util.drLEFT(ian, 6) = "[전자상거래]" Or util.drLEFT(ian, 6) = "[TM영업판매]") Then
+            If dt.Rows.Count > 0 And (util.drLEFT(ian, 7) = "[전자상거래]" Or util.drLEFT(ian, 8) = "[TM영업판매]") Then
 
                 With dt.Rows(0)
                     s담당 = "" : If util.NullToNum(.Item("표식")) = 0 Then s담당 = util.NullToStr(.Item("전체담당자")) Else s담당 = util.NullToStr(.Item("표식전체담당"))
