@@ -226,7 +226,9 @@ Partial Public Class Desk용지주문관리
         hzr = True
         ' hzr is set before the reload so ibz runs with it True; the connection is opened only for
         ' this call and closed right after.
-        Dim Hostconnection As New OleDbConnection(HostConnStr) : Hostconnection.Open() : ibz(Hostconnection, -4) : Hostconnection.Close()
+        Using Hostconnection As New OleDbConnection(HostConnStr)
+            Hostconnection.Open() : ibz(Hostconnection, -4) : Hostconnection.Close()
+        End Using
     End Sub
 
     Private Sub ieu(sender As Object, e As System.EventArgs) Handles ctm팩스상호등록.Click
@@ -259,20 +261,23 @@ Partial Public Class Desk용지주문관리
             Dim aPOS = CInt(fpS.Cells(row, ibq.pos("DDDDfpS", True, True)).Value)
 
             Dim ou = New OleDbConnection(HostConnStr) : ou.Open()
-            ' icp runs before and after the POS update, with ibd.고객코드 changed in between.
-            icp(ou)
-            ibd.고객코드 = CInt(drVAL(aArr(0), True))
-            iau = ibd.Encoding()
-            Dim cmd = ou.CreateCommand
-            ' OleDb binds ? by position, so the four AddWithValue calls must stay in SET-clause
-            ' order; FirmName receives the re-encoded order message.
-            cmd.CommandText = "Update [POS] SET operID=?, orderTMP=?, WorkPat=?, FirmName=? where no=" & CStr(aPOS)
-            cmd.Parameters.AddWithValue("?", If(DB상호1, ""))
-            cmd.Parameters.AddWithValue("?", If(DB상호2, ""))
-            cmd.Parameters.AddWithValue("?", If(FAX번호, ""))
-            cmd.Parameters.AddWithValue("?", If(iau, "")) : cmd.ExecuteNonQuery()
-            icp(ou)
-            ou.Close()
+            Try
+                ' icp runs before and after the POS update, with ibd.고객코드 changed in between.
+                icp(ou)
+                ibd.고객코드 = CInt(drVAL(aArr(0), True))
+                iau = ibd.Encoding()
+                Dim cmd = ou.CreateCommand
+                ' OleDb binds ? by position, so the four AddWithValue calls must stay in SET-clause
+                ' order; FirmName receives the re-encoded order message.
+                cmd.CommandText = "Update [POS] SET operID=?, orderTMP=?, WorkPat=?, FirmName=? where no=" & CStr(aPOS)
+                cmd.Parameters.AddWithValue("?", If(DB상호1, ""))
+                cmd.Parameters.AddWithValue("?", If(DB상호2, ""))
+                cmd.Parameters.AddWithValue("?", If(FAX번호, ""))
+                cmd.Parameters.AddWithValue("?", If(iau, "")) : cmd.ExecuteNonQuery()
+                icp(ou)
+            Finally
+                ou.Close()
+            End Try
         End If
     End Sub
 
@@ -287,18 +292,21 @@ Partial Public Class Desk용지주문관리
 
         If MsgBox("이 팩스주문과의 연결을 해제합니다, 괜찮겠습니까?", vbYesNo, DB상호2) = MsgBoxResult.No Then Return
         Dim ou = New OleDbConnection(HostConnStr) : ou.Open()
+        Try
 
-        icp(ou)
-        ' Unlinking resets only the customer code inside the encoded message; operID, orderTMP and
-        ' WorkPat keep their current values.
-        ibd.고객코드 = 0
-        Dim aMsg = ibd.Encoding()
-        Dim cmd = ou.CreateCommand
-        cmd.CommandText = "Update [POS] SET FirmName=? where no=" & CStr(aPOS)
-        cmd.Parameters.AddWithValue("?", If(aMsg, "")) : cmd.ExecuteNonQuery()
+            icp(ou)
+            ' Unlinking resets only the customer code inside the encoded message; operID, orderTMP and
+            ' WorkPat keep their current values.
+            ibd.고객코드 = 0
+            Dim aMsg = ibd.Encoding()
+            Dim cmd = ou.CreateCommand
+            cmd.CommandText = "Update [POS] SET FirmName=? where no=" & CStr(aPOS)
+            cmd.Parameters.AddWithValue("?", If(aMsg, "")) : cmd.ExecuteNonQuery()
 
-        icp(ou)
-        ou.Close()
+            icp(ou)
+        Finally
+            ou.Close()
+        End Try
     End Sub
 
 End Class
