@@ -61,10 +61,14 @@ Partial Public Class Desk용지주문관리
             iSeq = cmd.ExecuteScalar()
             If iSeq = 0 Then
                 처리결과 = "순번조회오류"
+                tran.Rollback()
+                scn.Close()
                 Return False
             End If
         Catch ex As Exception
             처리결과 = "순번조회오류" & ex.Message
+            tran.Rollback()
+            scn.Close()
             Return False
         End Try
         ' The command switches back to text so that the positional ? placeholders can be used for
