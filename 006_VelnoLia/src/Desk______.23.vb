@@ -70,9 +70,8 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
         '실물주문    승인완료    없음        01
         '이지팩스    출력요청    있음        01, 07
         '매출주문    출력요청    있음        04, 08
-        If 업무명 = "실물주문" AndAlso fpS.RowCount = 0 Then
-            ' Only 실물주문 is stopped on an empty grid here. The other task names go on to read the
-            ' active row.
+        If fpS.RowCount = 0 Then
+            ' Every task name is stopped on an empty grid here, before the active row is read.
             SIGN("발주할것이 없습니다", 2D, "", True, False, True)
             Exit Sub
         End If
@@ -90,7 +89,7 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
         If 업무명 = "이지팩스" Then
             ' Fax sending goes ahead only when the approval column begins with 출력요청. 가상주문 skips
             ' this check.
-            If drLEFT(주문승인, 6) <> "출력요청" Then
+            If drLEFT(주문승인, 4) <> "출력요청" Then
                 SIGN("출력요청인 것만 전송가능합니다", 2D, "", True, False, True)
                 Exit Sub
             End If
@@ -155,8 +154,8 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
             Dim eM2 = Convert.ToBase64String(bytes3)
             Dim bytes4() As Byte = System.Text.Encoding.UTF8.GetBytes(sM3)
             Dim eM3 = Convert.ToBase64String(bytes4)
-            System.Diagnostics.Process.Start("http://www.orders.example/smart/JavascriptParameter.aspx", _
-                                       tx_NO & "&eNO=" & eNO & "&eM1=" & eM1 & "&eM2=" & eM2 & "&eM3=" & eM3)
+            System.Diagnostics.Process.Start("http://www.orders.example/smart/JavascriptParameter.aspx" & _
+                                       tx_NO & "&eNO=" & Uri.EscapeDataString(eNO) & "&eM1=" & Uri.EscapeDataString(eM1) & "&eM2=" & Uri.EscapeDataString(eM2) & "&eM3=" & Uri.EscapeDataString(eM3))
         End With
     End Sub
 
@@ -209,33 +208,36 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
         ' and closed on every exit path below.
         Dim mCon As New OleDbConnection(HostConnStr)
         Dim LogCon As New OleDbConnection(ConnStr)
-        mCon.Open()
-        LogCon.Open()
+        Try
+            mCon.Open()
+            LogCon.Open()
 
-        ' The tax invoice is issued first. If it fails, 전자계산서 is not attempted. Every path,
-        ' whether success or failure, ends with 손익금액 update flag True, 출력정지 and closing both
-        ' connections.
-        If Not 전자세금계산서(mCon, LogCon) Then
+            ' The tax invoice is issued first. If it fails, 전자계산서 is not attempted. Every path,
+            ' whether success or failure, ends with 손익금액 update flag True, 출력정지 and closing both
+            ' connections.
+            If Not 전자세금계산서(mCon, LogCon) Then
+                COrderMsn손익금액변경(mCon, True)
+                Call 출력정지(mCon)
+                mCon.Close() : LogCon.Close()
+                Me.Cursor = Cursors.Arrow
+                에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
+                Exit Sub
+            End If
+            If Not Do전자계산서발행(mCon, LogCon) Then
+                COrderMsn손익금액변경(mCon, True)
+                Call 출력정지(mCon)
+                mCon.Close() : LogCon.Close()
+                Me.Cursor = Cursors.Arrow
+                에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
+                Exit Sub
+            End If
+
             COrderMsn손익금액변경(mCon, True)
             Call 출력정지(mCon)
+        Finally
             mCon.Close() : LogCon.Close()
             Me.Cursor = Cursors.Arrow
-            에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
-            Exit Sub
-        End If
-        If Not Do전자계산서발행(mCon, LogCon) Then
-            COrderMsn손익금액변경(mCon, True)
-            Call 출력정지(mCon)
-            mCon.Close() : LogCon.Close()
-            Me.Cursor = Cursors.Arrow
-            에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
-            Exit Sub
-        End If
-
-        COrderMsn손익금액변경(mCon, True)
-        Call 출력정지(mCon)
-        mCon.Close() : LogCon.Close()
-        Me.Cursor = Cursors.Arrow
+        End Try
 
         에러 = "성공" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
     End Sub
@@ -254,19 +256,22 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
         Me.Cursor = Cursors.WaitCursor
         stxMSG1 = "" : stxMSG2 = "" : stxMSG3 = ""
         Dim mCon As New OleDbConnection(HostConnStr)
-        mCon.Open()
-        If Not 상품권출력(mCon) Then
+        Try
+            mCon.Open()
+            If Not 상품권출력(mCon) Then
+                COrderMsn손익금액변경(mCon, False)
+                Call 출력정지(mCon)
+                mCon.Close()
+                Me.Cursor = Cursors.Arrow
+                에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
+                Exit Sub
+            End If
             COrderMsn손익금액변경(mCon, False)
             Call 출력정지(mCon)
+        Finally
             mCon.Close()
             Me.Cursor = Cursors.Arrow
-            에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
-            Exit Sub
-        End If
-        COrderMsn손익금액변경(mCon, False)
-        Call 출력정지(mCon)
-        mCon.Close()
-        Me.Cursor = Cursors.Arrow
+        End Try
         에러 = "성공" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
     End Sub
     '-----------------------------------------------------------------------------------------
