@@ -71,8 +71,8 @@ Partial Public Class Desk용지주문관리
         CMD = New System.Data.OleDb.OleDbCommandBuilder(DA)
         DT = New System.Data.DataTable
         Try
-            ' If no row matches orderIdx, Rows(0) throws and the Catch only logs, so nothing is
-            ' written.
+            ' If no row matches orderIdx, Rows(0) throws and the Catch logs and shows the error, so
+            ' nothing is written.
             DA.Fill(DT) : rstr = util.NullToStr(DT.Rows(0).Item("strmsn"))
 
             ' The order message is decoded, its deposit fields are overwritten from the selected
@@ -93,6 +93,7 @@ Partial Public Class Desk용지주문관리
             icp(CN)
         Catch ex As System.Exception
             util.F에러리포트("FUNCTON  입금선택 ERR [UPDATE orders Where idx=" + sq + "]" + ex.Message, "금액비교.log", False)
+            MsgBox("입금 업데이트가 저장되지 않았습니다." & vbCrLf & ex.Message, MsgBoxStyle.Critical)
         Finally
             CN.Close()
         End Try
