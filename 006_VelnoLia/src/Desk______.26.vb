@@ -427,9 +427,10 @@ Partial Public Class Desk용지택배승인
                 CdUnZipNET1.ActionDZ = CDUnZipNET.DUZACTION.DUZ_UNZIP
 
             Catch ex As Exception
-                ' Shows the full exception text and returns False at once, before the label and
-                ' cursor reset below.
+                ' Shows the full exception text, resets the label and cursor, and returns False.
                 MsgBox(ex.ToString, MsgBoxStyle.Critical, "다운로드실패")
+                Me.lb다운로드중.Visible = False
+                Me.Cursor = Cursors.Arrow
                 Return False
             End Try
 
