@@ -81,8 +81,8 @@ Partial Public Class Desk용지택배승인
 		sh.Name = "데이타"
 		' The text format is set before the values are written, so Excel keeps postal codes and
 		' numbers with leading zeros as text instead of converting them.
-		sh.Range("B1", s컬럼 & 1 + 송장출력물.GetUpperBound(0)).NumberFormat = "@"
-		sh.Range("B1", s컬럼 & 1 + 송장출력물.GetUpperBound(0)).Value = 송장출력물
+		sh.Range("A1", s컬럼 & 1 + 송장출력물.GetUpperBound(0)).NumberFormat = "@"
+		sh.Range("A1", s컬럼 & 1 + 송장출력물.GetUpperBound(0)).Value = 송장출력물
 		sh.Cells.EntireColumn.AutoFit()
 		xls.Visible = True
 		' Each marked row gets its own connection and an adapter whose update command comes from
@@ -99,7 +99,7 @@ Partial Public Class Desk용지택배승인
 			If dt.Rows.Count > 0 Then
 				With dt.Rows(0)
 					.Item("출고건수") = "2"
-					.Item("택배발송메모") = xJIGWON명 & "(지점) 이 " & Format(x가상시계, "YY/MM/DD HH:NN")
+					.Item("택배발송메모") = xJIGWON명 & "(지점) 이 " & Format(x가상시계, "yy/MM/dd HH:mm")
 					da.Update(dt)
 				End With
 			End If
@@ -199,7 +199,7 @@ Partial Public Class Desk용지택배승인
 			' Loads every shipment with the selected 출고일자. The transaction is begun afterwards on
 			' the same open connection.
 			Dim da As New OleDbDataAdapter( _
-			  "select 출고번호, 상태,분류,주문번호,출고건수,해운담당자,택배코드,행구분,배송메모 from 출고마스터 where 출고일자=?", conn)
+			  "select 출고번호, 상태,분류,주문번호,출고건수,해운담당자,택배코드,행구분,배송메모,출고일자 from 출고마스터 where 출고일자=?", conn)
 			da.SelectCommand.Parameters.AddWithValue("?", DTOC(dt송장번호.Value, False, 0))
 			da.Fill(dt)
 			Dim trn As OleDbTransaction = conn.BeginTransaction
@@ -221,7 +221,7 @@ Partial Public Class Desk용지택배승인
 					Dim idx As Integer = al_주문번호_분류.IndexOf(s출고분류 + s주문번호)
 					' Only rows with no 택배코드 yet are filled, so importing the same file again does
 					' not overwrite codes already assigned.
-					If idx > -1 And (s상태 = "작업준비" Or s상태 = "출고준비") And s출고번호 = DTOC(dt송장번호.Value, False, 0) And s택배코드 = "" Then
+					If idx > -1 And (s상태 = "작업준비" Or s상태 = "출고준비") And NullToStr(.Item("출고일자")) = DTOC(dt송장번호.Value, False, 0) And s택배코드 = "" Then
 						s택배코드 = al_주문번호(idx)
 						If drLEFT(s배송메모, 2) = "수량" Then
 							' Element 2 (배송메모) is later written to the 전화번호 field and element 3
@@ -229,11 +229,12 @@ Partial Public Class Desk용지택배승인
 							al.Add(New String() {s출고분류, s행구분, s배송메모, s택배코드})
 						End If
 						cmd.CommandText = "Update 출고마스터 Set 택배코드=? , 상태='출고준비',배송메모=?," _
-						& "출고건수=?"
+						& "출고건수=? where 출고번호=?"
 						cmd.Parameters.Clear()
 						cmd.Parameters.AddWithValue("?", s택배코드)
-						cmd.Parameters.AddWithValue("?", xJIGWON명 & "(지점) 이 " & Format(x가상시계, "YY/MM/DD HH:NN") & " 시점에서 택배엑셀하여 택배코드(송장번호)가 입력됨")
+						cmd.Parameters.AddWithValue("?", xJIGWON명 & "(지점) 이 " & Format(x가상시계, "yy/MM/dd HH:mm") & " 시점에서 택배엑셀하여 택배코드(송장번호)가 입력됨")
 						cmd.Parameters.AddWithValue("?", s출고건수)
+						cmd.Parameters.AddWithValue("?", .Item("출고번호"))
 						cmd.ExecuteNonQuery()
 					End If
 				End With
@@ -270,6 +271,8 @@ Partial Public Class Desk용지택배승인
 		cmd2.Parameters.Add("[내역 5]", OleDbType.VarChar, 160)
 		cmd2.Parameters.Add("[내역 6]", OleDbType.VarChar, 160)
 		cmd2.Parameters.Add("[내역 7]", OleDbType.VarChar, 160)
+		cmd2.Parameters.Add("[PC]", OleDbType.VarChar)
+		cmd2.Parameters.Add("[CID]", OleDbType.VarChar)
 		Dim s벤더 As String = "iMSNET"
 		Try
 			For k = 0 To al.Count - 1
@@ -288,15 +291,18 @@ Partial Public Class Desk용지택배승인
 				cmd2.Parameters(4).Value = ""
 				cmd2.Parameters(5).Value = ""
 				cmd2.Parameters(6).Value = ""
-				' The parameter named 내역 7 carries xCPU, and the one after it carries the fixed
+				' The parameter for PC carries xCPU, and the one for CID carries the fixed
 				' 택배발송 label.
-				cmd2.Parameters(7).Value = xCPU
-				cmd2.Parameters(8).Value = "택배발송"
+				cmd2.Parameters(7).Value = ""
+				cmd2.Parameters(8).Value = ""
+				cmd2.Parameters(9).Value = xCPU
+				cmd2.Parameters(10).Value = "택배발송"
 				cmd2.CommandText = "insert into SMS발송리스트 ([전화번호],[전화번호 2],[내역],[내역 2],[내역 3],[내역 4],[내역 5],[내역 6],[내역 7],PC,CID ) values (?,?,?,?,?,?,?,?,?,?,?)"
 				cmd2.ExecuteNonQuery()
 			Next
 		Catch ex As Exception
 			MsgBox(ex.Message)
+			Exit Sub
 		Finally
 			conn2.Close()
 		End Try
