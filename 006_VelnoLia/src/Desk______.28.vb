@@ -163,8 +163,8 @@ Partial Public Class Desk용지택배승인
 
     Private Sub bt금년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "-01-01")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "-12-31")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
@@ -173,8 +173,8 @@ Partial Public Class Desk용지택배승인
         Try
             ' As in bt전월, dt2 reads the dt1 just assigned, so both ends fall in the same earlier
             ' year.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "-01-01")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 2) & "-12-31")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
