@@ -385,6 +385,8 @@ Partial Public Class Desk전자충전관리
         ' cut off and the group closed.
         If drAT(" OR ", s, False) > 0 Then
             s = SUBS(s, 1, s.Length - 4) & ")" '마지막 OR와 공백제거
+        Else
+            s = "(1=1)"
         End If
         F멀티조건SQL = s
     End Function
