@@ -46,7 +46,7 @@ Partial Public Class Desk서비스메신저
 
 
         '평점 이미지
-        fpS.Cells(iRow, hqk.pos("평점2", True, True)).Value = Nothing
+        fpS.Cells(iRow, hqk.pos("평점1", True, True)).Value = Nothing
         ' A rating not in ar평가 gives IndexOf -1, and Images(-1) throws; the empty Catch then
         ' leaves the icon cell without an image instead of stopping the row fill.
         Try
