@@ -77,17 +77,16 @@ Partial Public Class Desk전자충전관리
                 com.ExecuteNonQuery()
             Else '질문 저장
                 com.CommandText = "insert into EMailQuestion (id,writer,emailAddr,regDay,subj,content,stCode1,stCode2,stCode3,stCode4,mainNo,subNo,memberNum,portal) " & _
-                    "values(@id,@writer,@emailAddr,(" & StrGetDate & "),@subj,@content,@stCode1,@stCode2,@stCode3,@stCode4,@mainNo,@subNo,@memberNum,@portal)"
-                com.ExecuteNonQuery()
-                ' Runs on the same command and still-open connection right after the insert; the
+                    "values(@id,@writer,@emailAddr,(" & StrGetDate & "),@subj,@content,@stCode1,@stCode2,@stCode3,@stCode4,@mainNo,@subNo,@memberNum,@portal); SELECT SCOPE_IDENTITY()"
+                ' The identity is read in the same batch as the insert, so it stays in scope; the
                 ' result is stored in iom.
-                com.CommandText = "SELECT SCOPE_IDENTITY()"
                 iom = CInt(com.ExecuteScalar())
             End If
         Catch chu As Exception
-            ' After an error the method does not return: the connection is closed, and the sending
-            ' and reload below still run.
+            ' After an error the connection is closed and the method returns, so nothing is sent
+            ' and the list is not reloaded.
             Me.Cursor = Cursors.Arrow : MsgBox(chu.Message) '※필요코드 
+            conn.Close() : Return
         End Try
         conn.Close()
         ion = 0
@@ -189,7 +188,7 @@ Partial Public Class Desk전자충전관리
         Catch ex As System.Data.OleDb.OleDbException
             Return
         End Try
-        If ioh.Rows.Count > 0 Then
+        If ioh.Rows.Count > 0 OrElse (iog IsNot Nothing AndAlso iog.Rows.Count > 0) Then
             ' Both tables are sorted by idx descending, so a position-by-position comparison is
             ' enough. For example, [105,104] becoming [106,105,104] differs in count and triggers
             ' a reload.
@@ -283,7 +282,7 @@ Partial Public Class Desk전자충전관리
         End If
         Me.Cursor = Cursors.WaitCursor
         Dim xrw As Integer = fpS.ActiveRowIndex
-        If fpS.RowCount = 0 Then Return
+        If fpS.RowCount = 0 Then Me.Cursor = Cursors.Arrow : Return
         Dim x상호 As String = fpS.Cells(xrw, ipz.pos("업체", True, True)).Text
         x상호 = STRT(x상호, "㈜", "")
         x상호 = STRT(x상호, "(농)", Chr(34))
@@ -324,6 +323,7 @@ Partial Public Class Desk전자충전관리
         xc.DataLoad(False)
         xc.isLoad = True
         xc.ShowDialog()
+        xc.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>
