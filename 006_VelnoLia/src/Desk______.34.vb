@@ -60,7 +60,7 @@ Partial Public Class Desk전자충전관리
 
         ' This check runs after the column branch whatever column was clicked: a row whose 문자 cell
         ' is marked 전화번호없음 gets iql for that row, followed by another iqy.
-        If util.drLEFT(fpS.Cells(rowPOS, ipz.pos("문자", True, True)).Text, 5) = "전화번호없음" Then
+        If util.drLEFT(fpS.Cells(rowPOS, ipz.pos("문자", True, True)).Text, 6) = "전화번호없음" Then
             Call iql(rowPOS)
             Call iqy()
         End If
@@ -112,7 +112,8 @@ Partial Public Class Desk전자충전관리
                 ' 2048-byte file gives indices 0 to 2047.
                 Dim byteData(CInt(fs.Length - 1)) As Byte
                 fs.Read(byteData, 0, CInt(fs.Length))
-                Dim conn As New OleDb.OleDbConnection(HostConnStr) '접속정보변수
+                sr1.Close()
+                Using conn As New OleDb.OleDbConnection(HostConnStr) '접속정보변수
                 conn.Open()
                 Dim sql As String = "UPDATE tblExCharge SET KakaoImg=? WHERE SID=" & iom
                 Dim cm As New OleDb.OleDbCommand(sql, conn)
@@ -120,11 +121,12 @@ Partial Public Class Desk전자충전관리
                 Dim objParam As OleDb.OleDbParameter
                 ' OleDb binds ? placeholders by position, so this single Binary parameter, sized
                 ' to the file length, fills the KakaoImg slot whatever its name.
-                objParam = cm.Parameters.Add("@KakaoImg", OleDb.OleDbType.Binary, CInt(fs.Length))
+                objParam = cm.Parameters.Add("@KakaoImg", OleDb.OleDbType.Binary, byteData.Length)
                 objParam.Value = byteData
 
                 cm.ExecuteNonQuery()
                 conn.Close()
+                End Using
 
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
@@ -145,15 +147,16 @@ Partial Public Class Desk전자충전관리
     Private Sub imgDN_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles imgDN.Click
         Try
 
-            Dim conn As New OleDb.OleDbConnection(HostConnStr) '접속정보변수
+            Dim byteImage As Byte()
+            Using conn As New OleDb.OleDbConnection(HostConnStr) '접속정보변수
             conn.Open()
             Dim sql As String = "SELECT KakaoImg FROM tblExCharge WHERE SID=" & iom
             Dim cm As New OleDb.OleDbCommand(sql, conn)
-            Dim byteImage As Byte()
             ' When no row matches or the column is NULL, TryCast yields Nothing and the user gets
             ' the no-photo message.
             byteImage = TryCast(cm.ExecuteScalar(), Byte())
             conn.Close()
+            End Using
 
             Dim objImage As Image = Nothing
 
@@ -163,6 +166,7 @@ Partial Public Class Desk전자충전관리
             Else
                 Using objMemoryStream As New IO.MemoryStream(byteImage, 0, byteImage.Length)
                     objMemoryStream.Write(byteImage, 0, byteImage.Length)
+                    objMemoryStream.Position = 0
                     ' FromStream with validation throws when the bytes are not a readable image,
                     ' so the Catch reports it before any file is written or viewer started.
                     objImage = Image.FromStream(objMemoryStream, True)
@@ -200,7 +204,7 @@ Partial Public Class Desk전자충전관리
         Dim rowpos As Integer
 
         rowpos = Me.fpS.ActiveRowIndex
-        If Me.fpS.IsSelected(rowpos, 0) = False Or util.drLEFT(fpS.Cells(rowpos, ipz.pos("수신처", True, True)).Text, 6) <> "전화번호" Then
+        If Me.fpS.IsSelected(rowpos, 0) = False Or util.drLEFT(fpS.Cells(rowpos, ipz.pos("수신처", True, True)).Text, 4) <> "전화번호" Then
             util.SIGN("먼저, 수신처를 선택해주세요", 2, "", True, False, True)
             Exit Sub
         End If
