@@ -50,9 +50,9 @@ Partial Public Class Desk전자충전관리
         End If
     End Sub
     Private Sub isr()
-        ' isr does nothing unless the charge button is enabled and its text starts with "充电".
+        ' isr does nothing unless the charge button is enabled and its text starts with "充电" or "충전".
         If bt충전.Enabled = False Then Exit Sub
-        If util.drLEFT(bt충전.Text, 2) <> "充电" Then Exit Sub
+        If util.drLEFT(bt충전.Text, 2) <> "充电" AndAlso util.drLEFT(bt충전.Text, 2) <> "충전" Then Exit Sub
 
         ' For example, 충전수 = 0 resets the button to a green "충전", and 충전수 > 0 with dNo = 0 marks
         ' the slip button "매출전표*" in pink.
