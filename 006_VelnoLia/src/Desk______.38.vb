@@ -67,7 +67,7 @@ Partial Public Class Desk전자충전관리
                 Dim f As New TIOSHEET(DBF, DNO)
                 f.ShowDialog()
             Else
-                ipu = "입금백지."
+                cn.Close() : ipu = "입금백지."
                 Return False
             End If
             dr2 = Nothing
@@ -119,16 +119,16 @@ Partial Public Class Desk전자충전관리
         cmd.Parameters.Add("상품코드", Data.OleDb.OleDbType.Integer)
         cmd.Parameters.Add("거래처코드", Data.OleDb.OleDbType.Integer)
         cmd.Parameters.Add("손익거래처코드", Data.OleDb.OleDbType.Integer)
-        cmd.Parameters.Add("비고원장", Data.OleDb.OleDbType.VarWChar, 255)
+        cmd.Parameters.Add("상품명", Data.OleDb.OleDbType.VarWChar, 255)
+        cmd.Parameters.Add("계정", Data.OleDb.OleDbType.Integer)
         cmd.Parameters.Add("세액", Data.OleDb.OleDbType.Decimal)
         cmd.Parameters.Add("출고금액", Data.OleDb.OleDbType.Decimal)
-        cmd.Parameters.Add("입금", Data.OleDb.OleDbType.Decimal)
+        cmd.Parameters.Add("비고원장", Data.OleDb.OleDbType.VarWChar, 255)
         cmd.Parameters.Add("잔액", Data.OleDb.OleDbType.Decimal)
-        cmd.Parameters.Add("계정", Data.OleDb.OleDbType.Integer)
         cmd.Parameters.Add("직원코드", Data.OleDb.OleDbType.Integer)
+        cmd.Parameters.Add("입금", Data.OleDb.OleDbType.Decimal)
         cmd.Parameters.Add("대차구분", Data.OleDb.OleDbType.Decimal)
         cmd.Parameters.Add("거래처직원", Data.OleDb.OleDbType.Integer)
-        cmd.Parameters.Add("상품명", Data.OleDb.OleDbType.VarWChar, 255)
         cmd.Parameters.Add("비고손익", Data.OleDb.OleDbType.VarWChar, 255)
 
         Dim Y출고 = "INSERT INTO " & dbf회사 & " (입금번호,수량,출도,상품코드,거래처코드,손익거래처코드,상품명,"
