@@ -88,21 +88,21 @@ Partial Public Class Desk전자충전관리
 
         Process.Start("IEXPLORE.exe", _
                       접속주소 _
-                      & "?" & "S1=" & enc공급자 & "&" _
-                      & "S2=" & enc공급받는자 & "&" _
-                      & "at=" & enc대금 & "&" _
-                      & "a=" & enc사업장)
+                      & "?" & "S1=" & Uri.EscapeDataString(enc공급자) & "&" _
+                      & "S2=" & Uri.EscapeDataString(enc공급받는자) & "&" _
+                      & "at=" & Uri.EscapeDataString(enc대금) & "&" _
+                      & "a=" & Uri.EscapeDataString(enc사업장))
         hostDR = Nothing
 
     End Sub
 
     ''' <summary>
-    ''' Shared by new and edit modes. "신규" needs at least one grid row, while "수정" is allowed only
+    ''' Shared by new and edit modes. Both need at least one grid row, and "수정" is allowed only
     ''' for rows whose status starts with "가상주문처리". Both modes have the user pick a customer and
     ''' then open the paper order form with that customer's details.
     ''' </summary>
     Private Sub 주문서출력(ByVal 구분 As String)
-        If 구분 = "신규" AndAlso fpS.RowCount = 0 Then
+        If fpS.RowCount = 0 Then
             SIGN("조회된 자료가 없습니다.", 2, "확인", True, False, True)
             Exit Sub
         End If
