@@ -21,6 +21,7 @@ Partial Public Class Desk서비스메신저
         ' This connection stays open for the rest of the method and is closed either on an error
         ' exit or after all updates have run.
         Dim conn As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.HostConnStr)
+        Try
         conn.Open()
         Dim cmd As OleDb.OleDbCommand = conn.CreateCommand
         Dim strSQL As String = "select * from " & Host시리얼 & "supportindb where seq=" & 선택번호
@@ -100,16 +101,16 @@ Partial Public Class Desk서비스메신저
             ' silver again, and any other value keeps the previous text.
             lb간이.ForeColor = Color.Red
             Select Case SUBS(업체구분, 5, 1)
-                Case 1
+                Case "1"
                     lb간이.Text = "간이"
                     lb간이.ForeColor = Color.Silver
-                Case 2
+                Case "2"
                     lb간이.Text = "간이예정자"
-                Case 3
+                Case "3"
                     lb간이.Text = "간이폐업"
-                Case 4
+                Case "4"
                     lb간이.Text = "간이해지"
-                Case 5
+                Case "5"
                     lb간이.Text = "법인"
             End Select
 
@@ -231,7 +232,7 @@ Partial Public Class Desk서비스메신저
                 ' A 업체전화 starting with "D" prepends 'D' to obs for this seq and blackens the name
                 ' cell.
                 If SUBS(업체전화, 1, 1) = "D" Then
-                    cmd.CommandText = "update newtkizok set obs='D'+ obs where seq=" & 선택번호
+                    cmd.CommandText = "update newtkizok set obs='D'+ obs where seq=" & 선택번호 & " and obs not like 'D%'"
                     cmd.ExecuteNonQuery()
                     fpS.Cells(index, hqk.pos("업체명", True, True)).ForeColor = Color.Black
                 End If
@@ -315,7 +316,7 @@ Partial Public Class Desk서비스메신저
                     gb입력.Text = "고객정보 입력내역"
                     bt등급.Text = ""
                     lb사용제품.Text = ""
-                    cmd.CommandText = "update newtkizok set obs='마'+ obs where seq=" & 선택번호
+                    cmd.CommandText = "update newtkizok set obs='마'+ obs where seq=" & 선택번호 & " and obs not like '마%'"
                     cmd.ExecuteNonQuery()
                     fpS.Cells(index, hqk.pos("업체명", True, True)).ForeColor = Color.Red
                 End If
@@ -327,6 +328,10 @@ Partial Public Class Desk서비스메신저
         conn.Close()
 
         Me.Cursor = Cursors.Arrow
+        Finally
+            conn.Close()
+            Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
     ''' <summary>
