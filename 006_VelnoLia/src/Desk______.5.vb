@@ -59,8 +59,8 @@ Partial Public Class Desk서비스메신저
         End If
 
         ' hqo and hqp both start as the same server-clock date and time text.
-        hqo = DTOC4(config.x서버시계, False) & " " & drLEFT(Format(config.x서버시계, "hh:mm:ss"), 5)
-        hqp = DTOC4(config.x서버시계, False) & " " & drLEFT(Format(config.x서버시계, "hh:mm:ss"), 5)
+        hqo = DTOC4(config.x서버시계, False) & " " & drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
+        hqp = DTOC4(config.x서버시계, False) & " " & drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
         hqq = fpS.Cells(rNo, hqk.pos("유형코드", True, True)).Text
         hqt = fpS.Cells(rNo, hqk.pos("처리코드", True, True)).Text
         hqm = 0
@@ -117,10 +117,12 @@ Partial Public Class Desk서비스메신저
         Try
             da.Fill(dt)
         Catch ex As OleDbException
+            conn.Close()
             lb평균처리시간라벨.Enabled = True
             F에러리포트("서비스메신저 조회 오류 SQL : " & sql & " / " & ex.Message, "Desk서비스메신저", False)
             Return
         Catch ex As Exception
+            conn.Close()
             lb평균처리시간라벨.Enabled = True
             F에러리포트("서비스메신저 조회 예외 SQL : " & sql & " / " & ex.Message, "Desk서비스메신저", False)
             Return
@@ -134,6 +136,7 @@ Partial Public Class Desk서비스메신저
             Dim dr As DataRow = dt.Rows(0)
             If dr("처리상태") = "완료" Then
                 If MsgBox("이미 완료된 서비스메신저입니다. 수정하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                    conn.Close()
                     lb평균처리시간라벨.Enabled = True
                     Return
                 End If
@@ -142,11 +145,13 @@ Partial Public Class Desk서비스메신저
                 ' status 처리 with 답변자 equal to the current staff name continues silently, while
                 ' another name asks first.
                 If hqz <> dr("답변자") AndAlso MsgBox(dr("답변자") + " 님이 처리중입니다. 계속하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                    conn.Close()
                     lb평균처리시간라벨.Enabled = True
                     Return
                 End If
             ElseIf dr("처리상태") = "취소" Then
                 MsgBox("취소된 서비스메신저는 수정할 수 없습니다.", MsgBoxStyle.OkOnly)
+                conn.Close()
                 lb평균처리시간라벨.Enabled = True
                 Return
             End If
