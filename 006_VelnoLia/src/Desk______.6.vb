@@ -14,8 +14,8 @@ Partial Public Class Desk서비스메신저
 
     ''' <summary>
     ''' Runs in a fixed order: average-time update, request insert, attachment upload, connection
-    ''' close, notifications, optional logging, then refresh. Failures in the database steps are
-    ''' only shown in a message box and the later steps still run.
+    ''' close, notifications, optional logging, then refresh. A failed insert is shown in a message
+    ''' box and ends the run; other database failures are only shown and the later steps still run.
     ''' </summary>
     Private Sub db자료올리기()
 
@@ -79,20 +79,24 @@ Partial Public Class Desk서비스메신저
                              "update bb_barcode set 순번 = @@identity where 출력시간 = " & StrGetDate & _
                              " and 순번 = " & hql
                 mycmd.ExecuteNonQuery()
+                mycmd.CommandText = "Select @@identity"
+                hql = mycmd.ExecuteScalar
             Else
                 mycmd.CommandText = "insert into bb_barcode (출력시간,비만클리닉문구,예약만들기문구,의사지시1, 의사지시2 ,서버출력시간, 서버출력완료시간, 발신번호, 수신번호,문자전송요청시간, 호출요청시간,출력확인요청시간,호출분류, 유형3번호) " & _
                         "values (@출력시간,@비만클리닉문구,@예약만들기문구,@의사지시1, @의사지시2, @서버출력시간, @서버출력완료시간, @발신번호, @수신번호,@문자전송요청시간, @호출요청시간,@출력확인요청시간,@호출분류, @유형3번호); " & _
                         "update bb_barcode set 순번 = @@identity where 출력시간 = " & StrGetDate & _
                         " and 순번 = 0"
                 mycmd.ExecuteNonQuery()
-                ' Takes the largest 순번 in the table as the row just stamped. Later attachment
+                ' Reads @@identity on the same connection as the 순번 just stamped. Later attachment
                 ' naming and db메모 rely on this.
-                mycmd.CommandText = "Select max(순번) from bb_barcode"
+                mycmd.CommandText = "Select @@identity"
                 hql = mycmd.ExecuteScalar
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message)
+            mycon.Close()
+            Exit Sub
         End Try
 
         ' Attaches only when hrd is "202" and a file path has been chosen.
@@ -100,10 +104,10 @@ Partial Public Class Desk서비스메신저
             Dim ftp As New k_FTP
             Dim s하드디스크문자열 As String
             Try
-                ' Only the hpj True path reads max(순번) again here. On the False path hql still
-                ' holds the value it had before the save.
+                ' Only the hpj True path reads @@identity again here. Both paths already set hql
+                ' to the 순번 stamped by the save.
                 If hpj = True Then
-                    mycmd.CommandText = "Select max(순번) from bb_barcode"
+                    mycmd.CommandText = "Select @@identity"
                     hql = mycmd.ExecuteScalar
                 End If
                 ' If hql is 0 or less, the copy and upload are skipped, but the chosen file label
@@ -181,7 +185,7 @@ Partial Public Class Desk서비스메신저
         End If
         ' Notice text goes out only for recipient "090" and when hrg has at least 10 characters.
         If hqx = "090" And hrg.Length >= 10 Then
-            If drLEFT(hqv, 5) = "[마취관리]" Then
+            If drLEFT(hqv, 6) = "[마취관리]" Then
                 MainUt.F공지문자발송(New String() {hrg}, "[마취관리]" & hqw, "", "", "0", False)
             Else
                 Dim c답변글자색 As Color = tb답변.ForeColor
