@@ -96,7 +96,7 @@ Partial Public Class Desk서비스메신저
 
 
         i = fpS.ActiveRowIndex
-        If fpS.RowCount = 0 Then Exit Sub
+        If fpS.RowCount = 0 Then Me.Cursor = Cursors.Arrow : Exit Sub
         s = fpS.Cells(i, hqk.pos(m.T(771078), True, True)).Text
         s = STRT(s, m.T(771086), "")
         s = STRT(s, m.T(771092), m.T(771098))
@@ -178,7 +178,7 @@ Partial Public Class Desk서비스메신저
         If xMAC복사(2).Trim() = "" Then SIGN(m.T(771226), 2, m.T(771246), True, False, True) : Exit Sub
 
         If xJIGWON = m.T(771258) Then
-            Dim sWord As String = tb검색.Text.Trim()
+            Dim sWord As String = tb검색.Text.Trim().Replace("'", "''")
             If sWord <> "" Then
                 sqls = m.T(771264) & xMAC복사(2).Trim() & m.T(771300) & xMAC복사(2).Trim() & m.T(771350) & xMAC복사(1) & m.T(771396) & sWord & m.T(771436)
             Else
@@ -276,6 +276,11 @@ Partial Public Class Desk서비스메신저
         S = ""
 
         rtn = UtilWebService.NoneQryHome(Sqls, S)
+        If Not rtn Then
+            MsgBox(S)
+            lb평균처리시간라벨.Enabled = True
+            Exit Sub
+        End If
 
         If is보조창모드 Then
             새로고침(-2)
