@@ -65,6 +65,7 @@ Partial Public Class Desk서비스메신저
         ' closes itself.
         If is보조창모드 And config.is보조메신저_창닫기 Then
             Me.Close()
+            If Me.IsDisposed Then Return
         End If
 
         ' Stop followed by Start makes the next tick a full interval from now.
@@ -319,7 +320,7 @@ Partial Public Class Desk서비스메신저
         ncustom = CInt(util.drVAL(the_order.고객코드, True))
 
 
-        If which용지주문 = "" AndAlso util.drLEFT(an상세번호, 6) <> "101" Then
+        If which용지주문 = "" AndAlso util.drLEFT(an상세번호, 3) <> "101" Then
             util.SIGN("", 2, "", True, False, True)
             lb평균처리시간라벨.Enabled = True
             Return
