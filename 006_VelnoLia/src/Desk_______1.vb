@@ -114,15 +114,15 @@ Partial Public Class Desk용지주문관리
             ' inquiry.
             If Dr1.Item("Coop") = "1" Then
                 '협조질문
-                If MsgBox("협조답변을 입력하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+                If MsgBox("협조답변을 입력하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then mCn.Close() : Exit Sub
             ElseIf Dr1.Item("Coop") = "0" Then
                 '일반답변
                 If iar <> Dr1.Item("답변자") Then
                     If MsgBox(Dr1.Item("답변자") + " 님이 본건에 대하여 답변하였습니다." + vbCrLf _
-                       + "답변을 다시 입력하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+                       + "답변을 다시 입력하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then mCn.Close() : Exit Sub
                 End If
             ElseIf Dr1.Item("Coop") = "2" Then
-                If MsgBox("기존답변을 입력하시겠습니까?", MsgBoxStyle.YesNo, "알림") = MsgBoxResult.No Then Exit Sub
+                If MsgBox("기존답변을 입력하시겠습니까?", MsgBoxStyle.YesNo, "알림") = MsgBoxResult.No Then mCn.Close() : Exit Sub
             End If
             tb답변자.Text = iar
 
@@ -173,7 +173,7 @@ Partial Public Class Desk용지주문관리
 
         ' Inquiries whose accumulated text starts with the Naver tag get the phone-consultation
         ' notice put in front of the template.
-        If drLEFT(ian, 6) = "[네이버]" Then
+        If drLEFT(ian, 5) = "[네이버]" Then
             iao = "▶네이버 접수건에 대한 답변은  전화상담 진행시에만 가능합니다." + iao
         End If
 
@@ -283,10 +283,11 @@ Partial Public Class Desk용지주문관리
             End If
         Catch E
 
-            ' A failed write restores the cursor and shows the error, but the code below still
-            ' runs and may send notifications.
+            ' A failed write restores the cursor, shows the error and stops before any
+            ' notification is sent.
             Me.Cursor = Cursors.Arrow
             MsgBox(E.Message)
+            Return
         End Try
 
         iaf = 0 '접수관련
@@ -377,6 +378,7 @@ Partial Public Class Desk용지주문관리
             mCn.Open()
             dA = New OleDbDataAdapter(Cmd, mCn)
             ' On a database error the poll returns at once, leaving hzx unchanged.
+            hzy = New DataTable
             dA.Fill(hzy)
         Catch ea1 As OleDbException
             ea = ea1
