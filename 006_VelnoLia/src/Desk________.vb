@@ -30,12 +30,18 @@ Public Class Desk클라우드백업통합
             xWebRequest.Method = Net.WebRequestMethods.Ftp.ListDirectory
             Dim response As Net.FtpWebResponse = xWebRequest.GetResponse
 
-            With New IO.StreamReader(response.GetResponseStream)
-                xs = .ReadToEnd
-                spFTPLIST = util.drSPLIT(xs, Chr(13) + Chr(10), 0, 20000)
-                .Close()
-            End With
-            response.Close()
+            Try
+                With New IO.StreamReader(response.GetResponseStream)
+                    Try
+                        xs = .ReadToEnd
+                        spFTPLIST = util.drSPLIT(xs, Chr(13) + Chr(10), 0, 20000)
+                    Finally
+                        .Close()
+                    End Try
+                End With
+            Finally
+                response.Close()
+            End Try
 
             Return spFTPLIST
 
@@ -207,7 +213,7 @@ Public Class Desk클라우드백업통합
 
         I = util.drAT("::", xFILE_NAME, False)
         If I > 0 Then
-            xFILE_NAME = util.SUBS(xFILE_NAME, I, 10000000).Trim
+            xFILE_NAME = util.SUBS(xFILE_NAME, I + 2, 10000000).Trim
 
             Me.Cursor = Cursors.WaitCursor
             Dim xPATH As String
