@@ -219,11 +219,12 @@ Public Class Deskbowling
         Next
         ' For each member, filters the rows to that member, sums at most ten of them in the view's
         ' sort order and rounds the mean; for example, 12 games whose first ten total 1,500 give
-        ' 150. A member with no rows keeps the 0 from F사원정보.
+        ' 150. A member with no rows is left at 0.
         For i = 0 To arr사원개조.Count - 1
             dt.DefaultView.RowFilter = "" & arr사원개조(i)
             dt.DefaultView.Sort = ""
             n = 0
+            arr사원속도(i) = 0
             For j = 0 To dt.DefaultView.Count - 1
                 n += 1
                 arr사원속도(i) += drVAL(CStr(dt.DefaultView(j)("")), True)
