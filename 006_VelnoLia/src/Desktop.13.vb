@@ -40,6 +40,7 @@ Partial Public Class DeskTop
             Dim connS상담 As New OleDbConnection(ConnStr)
             Dim S상담 As New TIOSHEET
             connS상담.Open()
+            Try
             Dim newS상담 As Integer = S상담.F신규번호(connS상담, DTOC(config.x서버시계, False, 0), "", "", True)
             S상담.Dispose()
 
@@ -73,6 +74,7 @@ Partial Public Class DeskTop
 
             Catch ex As Exception
                 MsgBox(ex.Message & eaFkVdCf4(717644))
+                Exit Sub
             End Try
 
 
@@ -131,6 +133,9 @@ Partial Public Class DeskTop
             tb거래처검색.Focus()
 
             Cursor = Cursors.Arrow
+            Finally
+                connS상담.Dispose()
+            End Try
         End If
     End Sub
 
@@ -187,12 +192,15 @@ Partial Public Class DeskTop
             If frm승인.YYMMDD.Text <> "" Or frm승인.HDSN.Text <> "" Then
                 Dim connFirst As New OleDbConnection(ConnStr)
                 connFirst.Open()
+                Try
                 Dim commFirst As OleDbCommand = connFirst.CreateCommand()
                 commFirst.CommandText = eaFkVdCf4(718518) & frm승인.HDSN.Text.Replace("'", "''") & _
                                         eaFkVdCf4(718570) & frm승인.YYMMDD.Text.Replace("'", "''") & _
                                         eaFkVdCf4(718594) & curCUS
                 commFirst.ExecuteNonQuery()
+                Finally
                 connFirst.Close()
+                End Try
             End If
         End If
     End Sub
