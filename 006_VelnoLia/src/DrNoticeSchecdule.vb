@@ -353,20 +353,20 @@ Public Class DrNoticeSchecdule
     ''' </summary>
     Private Sub bt다음달_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt다음달.Click
 
-        dt0.Value = dt0.Value.AddMonths(1)
         C증가 = True
+        dt0.Value = dt0.Value.AddMonths(1)
     End Sub
 
     Private Sub bt전월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
 
-        dt0.Value = dt0.Value.AddMonths(-1)
         C증가 = True
+        dt0.Value = dt0.Value.AddMonths(-1)
     End Sub
 
     Private Sub bt오늘_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt오늘.Click
 
-        dt0.Value = Today()
         C증가 = True
+        dt0.Value = Today()
     End Sub
 
 
@@ -670,8 +670,8 @@ Public Class DrNoticeSchecdule
         SqlConnection1 = New SqlClient.SqlConnection(dbstr)
 
         Dim DT As New DataTable
-        ' Query errors are swallowed; DT stays empty and is then handled like a result with no
-        ' rows.
+        ' Query errors are shown in a message box; DT then stays empty and is handled like a
+        ' result with no rows.
         Using Command As New SqlClient.SqlCommand(sql, SqlConnection1)
             Try
                 If SqlConnection1.State = ConnectionState.Closed Then
@@ -681,7 +681,9 @@ Public Class DrNoticeSchecdule
                     DT.Load(DataReader)
                 End Using
             Catch ex As Exception
+                MsgBox(ex.Message)
             Finally
+                SqlConnection1.Close()
             End Try
         End Using
 
@@ -782,7 +784,7 @@ Public Class DrNoticeSchecdule
         ' With nothing checked, the IN list is empty; the statement then fails on the server, and
         ' that message reaches ErrStr.
         Mstr = String.Empty
-        Mstr += "DELETE FROM Schedule"
+        Mstr += "DELETE FROM " & Gbn
         Mstr = Mstr & " WHERE autokey IN (" & Keys & ")"
         Try
             Using cmd As New SqlClient.SqlCommand(Mstr, co)
@@ -836,15 +838,15 @@ Public Class DrNoticeSchecdule
         nofinishstr = Dte다음달.ToString("yyyy-MM-dd")
         nofinishtime = cb종료시.Text.ToString() + ":" + cb종료분.Text.ToString()
 
-        ' On a single day the start must be strictly earlier, compared by combo index, hours first
-        ' and then minutes. Example: 09:30 to 09:30 fails, 09:30 to 10:00 passes. Across different
+        ' On a single day the start must be strictly earlier, compared by hour combo index first
+        ' and then by minute text. Example: 09:30 to 09:30 fails, 09:30 to 10:00 passes. Across different
         ' days the times are not compared.
         If Dte기준일 > Dte다음달 Then
             ErrStr = "생성하는 날자가 종료날짜보다 크면 안됩니다.."
         ElseIf Dte기준일 = Dte다음달 Then
             If cb시작시.SelectedIndex > cb종료시.SelectedIndex Then
                 ErrStr = "시작시간이 종료시간 보다 크면 안됩니다.."
-            ElseIf cb시작시.SelectedIndex = cb종료시.SelectedIndex AndAlso cb시작분.SelectedIndex >= cb종료분.SelectedIndex Then
+            ElseIf cb시작시.SelectedIndex = cb종료시.SelectedIndex AndAlso String.CompareOrdinal(cb시작분.Text, cb종료분.Text) >= 0 Then
                 ErrStr = "시작시간이 종료시간 보다 크면 안됩니다.."
             End If
         End If
@@ -863,7 +865,7 @@ Public Class DrNoticeSchecdule
 
         ' The VALUES list is positional: Subject receives @nocode (the mode text) and nocode
         ' receives @no (the selected code).
-        Mstr = Mstr & "INSERT INTO Schedule ( Subject, nocode, startdate, starttime, finishdate, finishtime, etc5 )" & vbNewLine
+        Mstr = Mstr & "INSERT INTO " & Gbn & " ( Subject, nocode, startdate, starttime, finishdate, finishtime, etc5 )" & vbNewLine
         Mstr = Mstr & "    values(@nocode, @no, @startdate, @starttime, @finishdate, @finishtime, @etc5)" & vbNewLine
         Dim co As New SqlClient.SqlConnection(dbstr)
         Try
@@ -954,7 +956,7 @@ Public Class DrNoticeSchecdule
                 i1 = getStr.IndexOf(":")
                 ' Searching from index 5 finds the second ':', so text shaped dddd:dd:dd gives 4
                 ' and 7.
-                i2 = getStr.IndexOf(":", 5)
+                i2 = If(getStr.Length >= 5, getStr.IndexOf(":", 5), -1)
                 If getStr.Length = 10 AndAlso S입력값.Length = 8 AndAlso i1 = 4 AndAlso i2 = 7 Then Return True
             Case C_column5, C_column7
                 i3 = getStr.IndexOf("-")
@@ -999,7 +1001,7 @@ Public Class DrNoticeSchecdule
         End If
 
         Dim str As String = String.Empty
-        str = "UPDATE sc_jung SET " & ColumnName & " = @Val WHERE autokey  = @autokey " & vbNewLine
+        str = "UPDATE " & If(rd메인.Checked, "schedule", "notice") & " SET " & ColumnName & " = @Val WHERE autokey  = @autokey " & vbNewLine
 
         Dim co As New SqlClient.SqlConnection(dbstr)
         Using cmd As New SqlClient.SqlCommand
@@ -1019,6 +1021,8 @@ Public Class DrNoticeSchecdule
                 MessageBox.Show(ex.Message.ToString, "SQL ERROR")
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString, "Exception")
+            Finally
+                co.Close()
             End Try
         End Using
     End Sub
