@@ -240,6 +240,8 @@ Public Class DrPrintForm
 
         ' Both body fonts use the same fixed-pitch family. pSay and TwoTitle position text by
         ' padding with spaces, so every character must have the same width as nCharH assumes.
+        If oPHeadFont IsNot Nothing Then oPHeadFont.Dispose()
+        If oPFont IsNot Nothing Then oPFont.Dispose()
         oPHeadFont = New Font("Courier New", pPoint, FontStyle.Bold, GraphicsUnit.Point)
         oPFont = New Font("Courier New", pPoint, FontStyle.Regular, GraphicsUnit.Point)
 
@@ -347,6 +349,11 @@ Public Class DrPrintForm
         oPrn.DrawLine(oPen, nX1, nY1, nX2, nY2)
     End Sub
 
+    Private Sub LINE(ByVal nY1 As Double, ByVal nX1 As Double, ByVal nY2 As Double, ByVal nX2 As Double, ByVal oPen As System.Drawing.Pen)
+        '-------------------------------------------------------------------------------
+        oPrn.DrawLine(oPen, CSng(nX1), CSng(nY1), CSng(nX2), CSng(nY2))
+    End Sub
+
 
     '---------------------------------------------------------------
     '            COLUMN POSITION 처리 
@@ -408,12 +415,12 @@ Public Class DrPrintForm
 
             If nEXCEPT < 0 And aCol(nn) > ABS(nEXCEPT) Then
                 nY2 = nY1 - nCharV * 2
-            Else
+            ElseIf nEXCEPT < 0 Then
                 nY2 = nY1
             End If
             If nEXCEPT2 < 0 And aCol(nn) > ABS(nEXCEPT2) Then
                 nObjs = nTopBoxLine + nCharV * 2.2
-            Else
+            ElseIf nEXCEPT2 < 0 Then
                 nObjs = nTopBoxLine
             End If
 
@@ -582,6 +589,8 @@ Public Class DrPrintForm
             Return ""
         End If
 
+        oPen.Dispose()
+        oPen = Nothing
         Return cSystemDate
     End Function
 
@@ -644,7 +653,7 @@ Public Class DrPrintForm
         '-------------------------------------------------------------------------------
         ' nRowPosi(mm) : 출력 시작행(mm) = nRowPosi + nCharV(mm) * number(line)
 
-        isLineMax = nRowPosi > nPHeight - 35
+        isLineMax = nRowPosi + nCharV * nSpace > nPHeight - 35
     End Function
 
     ''' <summary>
