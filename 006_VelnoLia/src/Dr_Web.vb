@@ -772,7 +772,7 @@ Public Class Dr_Web
             End If
         End If
 
-        If STAR = "Y" And NUM = 0 Then Return util.REPL(STAR, util.LEN(PIC))
+        If STAR = "Y" And NUM = 0 Then Return util.REPL("0", util.LEN(PIC))
         TEM1 = util.TRANS(NUM, PIC)
         I_DAND = util.drAT(".", TEM1, False)
         If I_DAND = 0 Then Return (TEM1)
@@ -782,7 +782,7 @@ Public Class Dr_Web
             DEJO = util.SUBS(DEJO, 1, util.LEN(DEJO) - 1) & "0"
         End If
         If STAR = "Y" Then
-            DEJO = util.STRT(DEJO, "0", "")
+            DEJO = util.STRT(DEJO, " ", "0")
         End If
 
         xxDEJ = util.SUBS(TEM1, I_DAND, 10000000)
@@ -897,7 +897,7 @@ Public Class Dr_Web
         x당사고정 = util.STRT(ConnStr, "당사고정연결명", "DRNET")
 
 
-        Response.Cookies("회사연결명").Value = FEncry.F암호걸기(Session.Item("JSADMIN").ToString, False)
+        Response.Cookies("회사연결명").Value = FEncry.F암호걸기(Session.Item("STARTCOMMIT").ToString, False)
         Response.Cookies("UID").Value = FEncry.F암호걸기(xWEBID.ToUpper, False)
         Response.Cookies("ASESNAME").Value = FEncry.F암호걸기(CStr(Session.Item("ASESNAME").ToUpper), False)
         Response.Cookies("ASES연결명").Value = FEncry.F암호걸기(ConnStr, False)
@@ -905,14 +905,14 @@ Public Class Dr_Web
         Response.Cookies("x지점고정").Value = x지점고정
         Response.Cookies("x사원고정").Value = x사원고정
 
-        Response.Cookies("SESSIONSTARTCOMMIT").Expires = Now.AddDays(1)
-        Response.Cookies("SESSIONUID").Expires = Now.AddDays(1)
-        Response.Cookies("SESSIONCONNSTR").Expires = Now.AddDays(1)
-        Response.Cookies("SESSIONASESNAME").Expires = Now.AddDays(1)
-        Response.Cookies("x세션지점고정").Expires = Now.AddDays(1)
-        Response.Cookies("x세션사원고정").Expires = Now.AddDays(1)
+        Response.Cookies("회사연결명").Expires = Now.AddDays(1)
+        Response.Cookies("UID").Expires = Now.AddDays(1)
+        Response.Cookies("ASES연결명").Expires = Now.AddDays(1)
+        Response.Cookies("ASESNAME").Expires = Now.AddDays(1)
+        Response.Cookies("x지점고정").Expires = Now.AddDays(1)
+        Response.Cookies("x사원고정").Expires = Now.AddDays(1)
         '2012-06-14
-        Response.Cookies("SESSIONJPASSWORD").Expires = Now.AddDays(1)
+        Response.Cookies("x암호로그인").Expires = Now.AddDays(1)
 
         Session.Item("BIZWEBCONNSTR") = xWEB_Users
         Response.Cookies("SESSIONP").Value = FEncry.F암호걸기(Session.Item("ASESPERMIT").ToString, False)
