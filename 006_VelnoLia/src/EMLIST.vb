@@ -94,8 +94,8 @@ Public Class EMLIST
         cfgINI_WORK구분 = cfgRead(str폼경로파일, cfgINI_기본값, "")
         If cfgINI_WORK구분 = "" Then cfgINI_WORK구분 = cfgINI_기본값
         ck미연결어음.Checked = BooIF(SUBS(cfgINI_WORK구분, 1, 1) = "Y", True, False)
-        ' A second character of "Y" leaves the box unchecked; any other character checks it.
-        ck소계표시.Checked = BooIF(SUBS(cfgINI_WORK구분, 2, 1) = "Y", False, True)
+        ' A second character of "Y" checks the box; any other character leaves it unchecked.
+        ck소계표시.Checked = BooIF(SUBS(cfgINI_WORK구분, 2, 1) = "Y", True, False)
 
         ' The earliest selectable date is 0101 of config.svSTARTYEAR, and both pickers share it.
         dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) + "0101")
@@ -225,6 +225,7 @@ Public Class EMLIST
         ' runs.
         If 상태조건문 = "" Then
             Me.Cursor = Cursors.Arrow
+            f.Dispose()
             SIGN("표시하고자 하는 전자어음 상태를 1개 이상 선택하세요.", 2, "", True, False, True)
             Return
         End If
@@ -246,9 +247,9 @@ Public Class EMLIST
             Case "금액" : strGROUP소계 = "(SI상태,SI거래처코드[10],SI거래처명[20],SI예보사)"
             Case "금액" : strGROUP소계 = "(SI상태,SI거래처코드[10],SI거래처명[20],SI예보사)"
         End Select
-        Dim WHERE상태조건 As String = "SI상태,"
+        Dim WHERE상태조건 As String = "MAX(SI상태) AS SI상태,"
         If rd지급어음.Checked Then
-            WHERE상태조건 = "SI상태,"
+            WHERE상태조건 = "MAX(SI상태) AS SI상태,"
         End If
         ' Both bounds are inclusive. strWHERE기간구분명 only labels the chosen basis in the subtitle.
         strWHERE기간구분 = ""
@@ -320,6 +321,7 @@ Public Class EMLIST
                                 "MAX(SI거래처코드) AS SI거래처코드, " & _
                                 "MAX(IFNULL(MF거래처명,SI거래처명)) AS SI거래처명, " & _
                                 "MAX(SI예보사) AS SI예보사, " & WHERE상태조건 & _
+                                "MAX(SI수표번호) AS SI수표번호, MAX(SI할인율) AS SI할인율, MAX(SI배서인) AS SI배서인, MAX(SI금리) AS SI금리, MAX(SI만기일) AS SI만기일, MAX(SI발행일) AS SI발행일, " & _
                                 "COUNT(*) AS 전체건수, SUM(SI금액) AS 전체금액" & _
                                 " FROM 전자어음" & _
                                 " WHERE (" + SUBS(상태조건문_2, 5, 10000000) + ")" & _
@@ -359,12 +361,12 @@ Public Class EMLIST
 
                 f.fpS.Cells(K, f.pos("건수", True)).Text = TRG(ROW.Item("전체건수"), config.xxPICGUM, "999999999")
                 f.fpS.Cells(K, f.pos("금액", True)).Text = F상태(ROW.Item("SI상태"))
-                f.fpS.Cells(K, f.pos("금액", True)).Text = NullToStr(ROW.Item("전체금액"))
+                f.fpS.Cells(K, f.pos("금액", True) + 1).Text = NullToStr(ROW.Item("전체금액"))
 
                 f.fpS.Cells(K, f.pos("결재미서명", True)).Text = NullToStr(ROW.Item("SI수표번호"))
                 f.fpS.Cells(K, f.pos("보관", True)).Text = NullToStr(ROW.Item("SI할인율"))
-                f.fpS.Cells(K, f.pos("건수", True)).Text = NullToStr(ROW.Item("SI배서인"))
-                f.fpS.Cells(K, f.pos("금액", True)).Text = NullToStr(ROW.Item("SI금리"))
+                f.fpS.Cells(K, f.pos("보관", True) + 1).Text = NullToStr(ROW.Item("SI배서인"))
+                f.fpS.Cells(K, f.pos("보관", True) + 2).Text = NullToStr(ROW.Item("SI금리"))
                 f.fpS.Cells(K, f.pos("만기일", True)).Text = NullToStr(ROW.Item("SI만기일"))
                 f.fpS.Cells(K, f.pos("발행일", True)).Text = NullToStr(ROW.Item("SI발행일"))
 
@@ -465,12 +467,13 @@ Public Class EMLIST
         Dim DA전표 As New OleDb.OleDbDataAdapter("SELECT MAX(SI거래처명) AS SI거래처명, " & _
                                                   "MAX(SI거래처코드) AS SI거래처코드, " & _
                                                   "MAX(SI상태) AS SI상태, " & _
+                                                  "SI수표종류, " & _
                                                   "SUM(SI금액) AS SI금액" & _
                                                   " FROM 전자어음" & _
                                                   " WHERE " & _
                                                   "(SI상태 = 0 OR SI상태 = 1 OR SI상태 = 2 OR SI상태 = 3 OR SI상태 = 4 OR SI상태 = 5 OR SI상태 = 6)" & _
                                                   " AND SI만기일 >= '" + strDD1 + "' AND SI만기일 <= '" + strDD2 + "'" & _
-                                                  " GROUP BY SI거래처코드,SI상태" & _
+                                                  " GROUP BY SI거래처코드,SI상태,SI수표종류" & _
                                                   " ORDER BY SI거래처코드,SI상태", CN전표)
         Dim DT전표 As New DataTable
         Dim ROW As DataRow
@@ -485,6 +488,12 @@ Public Class EMLIST
         Dim K As Integer
 
         DA전표.Fill(DT전표)
+        If DT전표.Rows.Count = 0 Then
+            Me.Cursor = Cursors.Arrow
+            f.Dispose()
+            SIGN("조건에 맞는 자료가 없습니다.", 2, "", True, False, True)
+            Return
+        End If
         f.fpS.RowCount = 0
         For I = 0 To DT전표.Rows.Count - 1
             ROW = DT전표.Rows(I)
@@ -512,12 +521,12 @@ Public Class EMLIST
                 f.fpS.Cells(K, f.pos("총금액", True)).Text = TRG(cnt결재, config.xxPICGUM, "999999999999999")
                 f.fpS.Cells(K, f.pos("건수", True)).Text = TRG(cnt부도, config.xxPICGUM, "999999999")
                 f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(cnt미결총금액, config.xxPICGUM, "999999999999999")
-                f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(cnt보관, config.xxPICGUM, "999999999999999")
+                f.fpS.Cells(K, f.pos("금액", True) + 1).Text = TRG(cnt보관, config.xxPICGUM, "999999999999999")
                 f.fpS.Cells(K, f.pos("결재미서명", True)).Text = TRG(cnt배서, config.xxPICGUM, "999999999999999")
                 f.fpS.Cells(K, f.pos("보관", True)).Text = TRG(cnt할인, config.xxPICGUM, "999999999999999")
-                f.fpS.Cells(K, f.pos("건수", True)).Text = TRG(cnt할인총금액, config.xxPICGUM, "999999999999999")
-                f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(dif금액, config.xxPICGUM, "999999999999999")
-                f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(dif금액총금액, config.xxPICGUM, "999999999999999")
+                f.fpS.Cells(K, f.pos("보관", True) + 1).Text = TRG(cnt할인총금액, config.xxPICGUM, "999999999999999")
+                f.fpS.Cells(K, f.pos("보관", True) + 2).Text = TRG(dif금액, config.xxPICGUM, "999999999999999")
+                f.fpS.Cells(K, f.pos("보관", True) + 3).Text = TRG(dif금액총금액, config.xxPICGUM, "999999999999999")
                 cnt결재 = 0 : cnt부도 = 0 : cnt보관 = 0 : cnt배서 = 0 : cnt할인 = 0 : dif금액 = 0
                 상태총금액 = ROW.Item("SI거래처코드")
             End If
@@ -556,12 +565,12 @@ Public Class EMLIST
         f.fpS.Cells(K, f.pos("총금액", True)).Text = TRG(cnt결재, config.xxPICGUM, "999999999999999")
         f.fpS.Cells(K, f.pos("건수", True)).Text = TRG(cnt부도, config.xxPICGUM, "999999999")
         f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(cnt미결총금액, config.xxPICGUM, "999999999999999")
-        f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(cnt보관, config.xxPICGUM, "999999999999999")
+        f.fpS.Cells(K, f.pos("금액", True) + 1).Text = TRG(cnt보관, config.xxPICGUM, "999999999999999")
         f.fpS.Cells(K, f.pos("결재미서명", True)).Text = TRG(cnt배서, config.xxPICGUM, "999999999999999")
         f.fpS.Cells(K, f.pos("보관", True)).Text = TRG(cnt할인, config.xxPICGUM, "999999999999999")
-        f.fpS.Cells(K, f.pos("건수", True)).Text = TRG(cnt할인총금액, config.xxPICGUM, "999999999999999")
-        f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(dif금액, config.xxPICGUM, "999999999999999")
-        f.fpS.Cells(K, f.pos("금액", True)).Text = TRG(dif금액총금액, config.xxPICGUM, "999999999999999")
+        f.fpS.Cells(K, f.pos("보관", True) + 1).Text = TRG(cnt할인총금액, config.xxPICGUM, "999999999999999")
+        f.fpS.Cells(K, f.pos("보관", True) + 2).Text = TRG(dif금액, config.xxPICGUM, "999999999999999")
+        f.fpS.Cells(K, f.pos("보관", True) + 3).Text = TRG(dif금액총금액, config.xxPICGUM, "999999999999999")
 
         f.P합계표시(False, False, "", 0, False, 1, False)
 
