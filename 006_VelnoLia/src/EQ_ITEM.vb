@@ -46,6 +46,7 @@ Public Class EQ_ITEM
 
         Conn.Open()
 
+        Try
         Cmd = Conn.CreateCommand
 
         ' With an empty specification the GYU pattern is "%%", which matches every GYU that is not
@@ -61,7 +62,9 @@ Public Class EQ_ITEM
             ListBox1.Items.Add(Dr.Item("ITEM") & ":" & Dr.Item("GYU") & ":" & Dr.Item("MAKER"))
             li_cnt = li_cnt + 1
         Loop
+        Finally
         Conn.Close()
+        End Try
 
         ' With any match, the user reviews the list and presses 적용 themselves; with none, the item
         ' is accepted at once.
