@@ -27,6 +27,7 @@ Public Class EX_InsertPicturesinExcel
 
         graphics.DrawString(p바코드, font, Brushes.Black, 40, 100)
         image.Save(new파일, System.Drawing.Imaging.ImageFormat.Png)
+        font.Dispose() : graphics.Dispose() : image.Dispose()
 
         Try
             ' File.Delete does not throw on a missing file, so only a locked or inaccessible file
@@ -38,18 +39,26 @@ Public Class EX_InsertPicturesinExcel
         End Try
 
         Dim xls As New Excel.Application
-        Dim book As Excel.Workbook = xls.Workbooks.Open(p엑셀원본파일)
-        Dim sheet As Excel.Worksheet = book.Worksheets(1)
+        Dim book As Excel.Workbook = Nothing
+        Dim sheet As Excel.Worksheet = Nothing
+        Try
+            book = xls.Workbooks.Open(p엑셀원본파일)
+            sheet = book.Worksheets(1)
 
-        ' The picture is not linked but saved with the sheet, placed at the top-left at 100x30
-        ' points, so the 1000x200 image is scaled down.
-        sheet.Shapes.AddPicture(new파일, Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, 0, 0, 100, 30)
-        sheet.SaveAs(old파일)
-        book.Close()
-        xls.Quit()
+            ' The picture is not linked but saved with the sheet, placed at the top-left at 100x30
+            ' points, so the 1000x200 image is scaled down.
+            sheet.Shapes.AddPicture(new파일, Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, 0, 0, 100, 30)
+            sheet.SaveAs(old파일)
+            book.Close()
+        Catch
+            If book IsNot Nothing Then book.Close(False)
+            Throw
+        Finally
+            xls.Quit()
 
-        ' Releases the COM references after Quit so the Excel process can exit.
-        oph(xls) : oph(book) : oph(sheet)
+            ' Releases the COM references after Quit so the Excel process can exit.
+            oph(xls) : oph(book) : oph(sheet)
+        End Try
 
         Try
             ' The source is deleted first because File.Copy without overwrite throws when the
@@ -110,7 +119,6 @@ Public Class EX_InsertPicturesinExcel
     End Sub
 
     Shared Function GetPhoto(ByVal filePath As String) As Byte()
-        filePath = "D:\15.bmp"
         Dim photo As Byte()
         Dim stream As New IO.FileStream(filePath, IO.FileMode.Open, IO.FileAccess.Read)
         Dim reader As New IO.BinaryReader(stream)

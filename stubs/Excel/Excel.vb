@@ -113,7 +113,8 @@ Namespace Microsoft.Office.Interop.Excel
             End Using
         End Sub
 
-        Public Sub Close()
+        ' Closes without saving whatever SaveChanges says; the program saves through SaveAs.
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
             mApp.Workbooks.Forget(Me)
         End Sub
     End Class
