@@ -125,6 +125,7 @@ Public Class EasyFax
             If dt.Rows.Count > 0 Then
 
                 For r = 0 To dt.Rows.Count - 1
+                    Try
                     cmd = connADO.CreateCommand
 
                     cmd.CommandText = "SELECT COUNT(*) FROM 쇼핑몰처리설정 WHERE 쇼핑몰명 = ?"
@@ -147,8 +148,8 @@ Public Class EasyFax
                         Dim strMemo As String
 
                         ' Codes index these arrays directly: 결제구분 2 gives "결제구분2". A code above 3,
-                        ' or above 7 for 주문구분, throws and the Catch ends the whole loop, leaving
-                        ' the remaining orders unrecorded.
+                        ' or above 7 for 주문구분, throws and only that order is skipped; the
+                        ' remaining orders are still recorded.
                         s결제구분 = New String() {"결제구분0", "결제구분1", "결제구분2", "결제구분3"}
                         s주문구분 = New String() {"주문구분0", "주문구분1", "주문구분2", "주문구분3", _
                                                  "주문구분4", "주문구분5", "주문구분6", "주문구분7"}
@@ -178,13 +179,15 @@ Public Class EasyFax
                         cmd.Parameters.Add("@주문번호", OleDbType.VarChar, 50).Value = util.NullToStr(oDRV.Item("주문번호"))
                         cmd.Parameters.Add("@상품코드", OleDbType.VarChar, 50).Value = util.NullToStr(oDRV.Item("ShopItemCode"))
                         cmd.Parameters.Add("@상품명", OleDbType.VarChar, 50).Value = util.NullToStr(oDRV.Item("ShopItem"))
-                        cmd.Parameters.Add("@상품옵션", OleDbType.VarChar, 50).Value = util.NullToStr(oDRV.Item("주문번호"))
-                        cmd.Parameters.Add("@수량", OleDbType.VarChar, 50).Value = util.NullToStr(oDRV.Item("주문번호"))
+                        cmd.Parameters.Add("@상품옵션", OleDbType.VarChar, 50).Value = util.NullToStr(oDRV.Item("ShopItemOption"))
+                        cmd.Parameters.Add("@수량", OleDbType.VarChar, 50).Value = util.NullToStr(oDRV.Item("ItemCnt"))
 
                         cmd.ExecuteNonQuery()
 
                         oDRV = Nothing
                     End If
+                    Catch ex As Exception
+                    End Try
                 Next
             End If
         Catch ex As Exception
@@ -306,9 +309,9 @@ Public Class EasyFax
 
         If dtAcct.Rows.Count > 0 Then
             Dim oRow As DataRow = dtAcct.Rows(0)
-            ' CStr on a DBNull STR3 throws; STR4 goes through NullToStr, so an empty address is
+            ' STR3 and STR4 go through NullToStr, so an empty name or address is
             ' allowed.
-            strCustName = CStr(oRow("STR3"))
+            strCustName = NullToStr(oRow("STR3"))
             strCustAddr = NullToStr(oRow("STR4"))
             oRow = Nothing
         End If
@@ -321,10 +324,15 @@ Public Class EasyFax
         ' The buffer is sized to the file length and filled by one Read call, which limits a file
         ' to what fits in an Integer-indexed array.
         Dim bytes(stream.Length - 1) As Byte
-        stream.Read(bytes, 0, CType(stream.Length, Integer))
+        Try
+            stream.Read(bytes, 0, CType(stream.Length, Integer))
+        Finally
+            rsr.Close()
+        End Try
 
         Dim conn As New OleDbConnection(HostConnStr)
         conn.Open()
+        Try
         oCmd = conn.CreateCommand
         Dim strCommand As String = "insert into BLOG " &
                     "(STR1,STR2,STR3,STR4,STR5,STR6,blog) Values (?,?,?,?,?,?,?)"
@@ -337,10 +345,12 @@ Public Class EasyFax
         oCmd.Parameters.Add("@STR6", OleDbType.VarChar, 50).Value = strRemark2
         ' The binary parameter is sized to the file length so the whole image is sent in the blog
         ' column.
-        oCmd.Parameters.Add("@blog", OleDbType.Binary, CType(stream.Length, Integer)).Value = bytes
+        oCmd.Parameters.Add("@blog", OleDbType.Binary, bytes.Length).Value = bytes
 
         oCmd.ExecuteNonQuery()
+        Finally
         conn.Close()
+        End Try
 
     End Sub
 
