@@ -88,8 +88,8 @@ Partial Public Class ILMAIN
             Select Case ActiveCol
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871686), True, True)
                     m결과줄()
-                Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871696), True, True) And ASCAN(New Integer() {7, 8, 9, 10}, col구분) = -1
-                    m계산서폭이()
+                Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871696), True, True)
+                    If ASCAN(New Integer() {7, 8, 9, 10}, col구분) = -1 Then m계산서폭이()
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871704), True, True)
                     wpq()
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871712), True, True)
