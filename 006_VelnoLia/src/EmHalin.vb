@@ -59,6 +59,8 @@ Public Class EmHalin
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()
+            Case Keys.F5
+                bt저장_Click(bt저장, EventArgs.Empty)
         End Select
     End Sub
 
