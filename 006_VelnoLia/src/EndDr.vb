@@ -26,12 +26,16 @@ Public Class EndDr
             Dim _Cmd As OleDbCommand
             Dim _conn As OleDbConnection
             _conn = New OleDbConnection(ConnStr)
-            _conn.Open()
-            _Cmd = _conn.CreateCommand
-            ' Null 관리위해 values become empty strings, so after this no row in 마스타 holds null there.
-            _Cmd.CommandText = "Update 마스타 set 마스타.관리위해 ='' where 마스타.관리위해 is null"
-            _Cmd.ExecuteNonQuery()
-            _conn.Close()
+            Try
+                _conn.Open()
+                _Cmd = _conn.CreateCommand
+                ' Null 관리위해 values become empty strings, so after this no row in 마스타 holds null there.
+                _Cmd.CommandText = "Update 마스타 set 마스타.관리위해 ='' where 마스타.관리위해 is null"
+                _Cmd.ExecuteNonQuery()
+            Finally
+                _conn.Close()
+                _conn.Dispose()
+            End Try
         End If
 
         If ckMDB압축종료.Checked Then
