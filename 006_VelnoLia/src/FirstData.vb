@@ -989,7 +989,7 @@ Public Class FirstData
         Case eCARD_WORK.승인취소
           fuction = "응답생성최종데이터_카드_취소()"
           pKey = New String() {"수신전문", "사업자번호", "부가세", "물품대금", "면세금액", "봉사료"}
-          pStx = New String() {사업자번호, 총금액, 원승인번호, 원승인일자, 봉사료, 서명}
+          pStx = New String() {사업자번호, 총금액, 부가세, 과세금액, 면세금액, 봉사료}
 
         Case eCARD_WORK.환불
           MsgBox("강제")
@@ -1013,7 +1013,7 @@ Public Class FirstData
           End If
           fuction = "응답생성최종데이터_현금영수증_승인()"
           pKey = New String() {"수신전문", "사업자번호", "부가세", "물품대금", "면세금액", "봉사료", "조회구분"}
-          pStx = New String() {사업자번호, 총금액, 부가세, 과세금액, 면세금액, 서명, work_kind}
+          pStx = New String() {사업자번호, 총금액, 부가세, 과세금액, 면세금액, 봉사료, work_kind}
 
         Case eCARD_WORK.승인취소
           fuction = ""
@@ -1139,6 +1139,7 @@ Public Class FirstData
             card_no = "000000000000"
 
         End Select
+        Me.pCardResult.CARD_NO = card_no
 
 
       End With
@@ -1147,7 +1148,7 @@ Public Class FirstData
 
       ' For a failed status, the only action is an optional message box showing 응답상태중. pCardResult
       ' keeps its previous fields and nResult is not set on this path.
-      If gs전문읽기(dt, "Key", "응답상태초", "Value").ToString().Substring(0, 2) = "Z" _
+      If gs전문읽기(dt, "Key", "응답상태초", "Value").ToString().Substring(0, 1) = "Z" _
         Or gs전문읽기(dt, "Key", "응답상태초", "Value").ToString().Substring(0, 2) = "ZF" Then
 
         MsgBox("" & gs전문읽기(dt, "Key", "응답상태중", "Value").ToString())
