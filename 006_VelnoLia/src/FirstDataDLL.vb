@@ -2,7 +2,7 @@ Module FirstDataDLL
     Public is연결상태2015 As Boolean = False
 
     Public Declare Function FDK_Creat Lib "FDK_Module.dll" Alias "FDK_Creat" () As Integer
-    Public Declare Function FDK_Destroy Lib "FDK_Module.dll" Alias "FDK_Destroy" (ByVal iProcID As Long) As Integer
+    Public Declare Function FDK_Destroy Lib "FDK_Module.dll" Alias "FDK_Destroy" (ByVal iProcID As Integer) As Integer
     Public Declare Function FDK_Input Lib "FDK_Module.dll" Alias "FDK_Input" (ByVal iProcID As Integer, ByVal szKey As String, ByVal szValue As String) As Integer
     Public Declare Function FDK_Output Lib "FDK_Module.dll" Alias "FDK_Output" (ByVal iProcID As Integer, ByVal szKey As String, ByVal pGetBuf As Byte(), ByVal iGetBufLen As Integer) As Integer
     Public Declare Function FDK_Execute Lib "FDK_Module.dll" Alias "FDK_Execute" (ByVal iProcID As Integer, ByVal szWorkKey As String) As Integer
