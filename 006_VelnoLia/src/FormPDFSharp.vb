@@ -188,6 +188,7 @@ Partial Public Class FormPDFSharp
         ' Free unmanaged ressources.
         '
         gfx.Dispose()
+        document.Save("FormPDFSharp.pdf")
         '
         ' Close() is recommended at this place to make sure
         ' everything is disposed and released before leaving this function.
