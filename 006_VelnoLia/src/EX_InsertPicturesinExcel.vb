@@ -85,14 +85,21 @@ Public Class EX_InsertPicturesinExcel
         End Try
 
         Dim xls As New Excel.Application
-        Dim book As Excel.Workbook = xls.Workbooks.Open(c파일)
-        Dim sheet As Excel.Worksheet = book.Worksheets(1)
-        sheet.Shapes.AddPicture("D:\A0.jpg", Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, 50, 50, 300, 45)
-        sheet.SaveAs(파일)
-        book.Close()
-        xls.Quit()
-
-        oph(xls) : oph(book) : oph(sheet)
+        Dim book As Excel.Workbook = Nothing
+        Dim sheet As Excel.Worksheet = Nothing
+        Try
+            book = xls.Workbooks.Open(c파일)
+            sheet = book.Worksheets(1)
+            sheet.Shapes.AddPicture("D:\A0.jpg", Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, 50, 50, 300, 45)
+            sheet.SaveAs(파일)
+            book.Close()
+        Catch
+            If book IsNot Nothing Then book.Close(False)
+            Throw
+        Finally
+            xls.Quit()
+            oph(xls) : oph(book) : oph(sheet)
+        End Try
 
         Try
             IO.File.Delete(c파일)
