@@ -82,6 +82,26 @@ Public Class ScreenLoadTests
     End Sub
 
     ''' <summary>
+    ''' EMLIST stores its two options when it closes ("Y" for a checked box) and ticks them again when it opens: a
+    ''' ticked 소계표시 comes back ticked.
+    ''' </summary>
+    <Fact>
+    Public Sub EMLIST_소계표시를_켜고_닫으면_다시_열어도_켜져_있다()
+        Dim f As EMLIST = CType(Open("EMLIST"), EMLIST)
+        Dim subtotal As Boolean = f.ck소계표시.Checked
+        f.ck소계표시.Checked = True
+        Done(f)
+        f = CType(Open("EMLIST"), EMLIST)
+        Try
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.True(f.ck소계표시.Checked)
+        Finally
+            f.ck소계표시.Checked = subtotal
+            Done(f)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' WOLGE and WOLGEYY list the expense accounts (BIARR) in their 관리비 box. BIARR's entries come from the account
     ''' names in 기장처리계정명칭 (Initial.GEJONG_READ); no code here writes that table (GEJONG_EDIT's SQL is hidden), so
     ''' the test puts in a name for each expense account (231-330, 611-700) and reloads them the way GEJONG_EDIT does.
