@@ -47,6 +47,7 @@ Partial Public Class DeskTop
 
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "Getting Bids by 거래처 to cn입찰 starting...", "DeskTop.정보표시()", False)
 		cn입찰.Open()
+		Try
 		If cnHost Is Nothing Then
 			cnHost = New OleDb.OleDbConnection(ConnStr)
 			F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "cnHost connection started in DeskTop.정보표시()", "DeskTop.정보표시()", False)
@@ -147,8 +148,10 @@ Partial Public Class DeskTop
 		Else
 			bt등급.Text = ""
 		End If
-		cn입찰.Close()
-		If bOwnHost Then cnHost.Close()
+		Finally
+			cn입찰.Close()
+			If bOwnHost Then cnHost.Close()
+		End Try
 
 		' Cursor and status text are reset only on this path, after every step above has finished.
 		Me.Cursor = Cursors.Arrow
