@@ -101,4 +101,37 @@ Public Class Open1Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The staff board opens as the desk's menu opens it (util.F독립폼관리); when its host database can't be opened on the
+    ''' first load (here no host is set), it says why in a message box and stays open instead of failing on the posts it
+    ''' never read.
+    ''' </summary>
+    <Fact>
+    Public Sub 직원게시판이_호스트에_닿지_못하면_알리고_열린다()
+        ProgramStart.LogIn()
+        Dim host As String = config.HostConnStr
+        Try
+            config.HostConnStr = ""
+            Dim seen As Integer
+            SyncLock ProgramStart.Messages
+                seen = ProgramStart.Messages.Count
+            End SyncLock
+            Dim f As Form = util.F독립폼관리(New Desk직원게시판, "", False, False)
+            Application.DoEvents()
+            Try
+                Assert.Empty(ProgramStart.Thrown)
+                Assert.True(f.Visible, f.Name)
+                SyncLock ProgramStart.Messages
+                    Assert.True(ProgramStart.Messages.Count > seen)
+                End SyncLock
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        Finally
+            config.HostConnStr = host
+            ProgramStart.LogOut()
+        End Try
+    End Sub
+
 End Class
