@@ -901,7 +901,7 @@ Public Class Dr_Web
         Response.Cookies("UID").Value = FEncry.F암호걸기(xWEBID.ToUpper, False)
         Response.Cookies("ASESNAME").Value = FEncry.F암호걸기(CStr(Session.Item("ASESNAME").ToUpper), False)
         Response.Cookies("ASES연결명").Value = FEncry.F암호걸기(ConnStr, False)
-        Response.Cookies("x암호로그인").Value = FEncry.F암호걸기(CStr(Session.Item("x암호로그인").ToUpper), False)
+        Response.Cookies("x암호로그인").Value = FEncry.F암호걸기(CStr(Session.Item("JPASSWORD").ToUpper), False)
         Response.Cookies("x지점고정").Value = x지점고정
         Response.Cookies("x사원고정").Value = x사원고정
 
