@@ -97,7 +97,7 @@ Partial Public Class Desk용지택배승인
         dt2.CustomFormat = "yyyy-MM-dd"
         dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "-08-01")
         dt2.MinDate = dt1.MinDate
-        dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+        dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
         dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
     End Sub
 
@@ -110,7 +110,7 @@ Partial Public Class Desk용지택배승인
         Try
             ' These Try blocks swallow any failure. The pickers then keep whatever was assigned
             ' before the exception.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
         Catch ex As Exception
 
@@ -121,7 +121,7 @@ Partial Public Class Desk용지택배승인
         Try
             ' dt1 is set first, and dt2 is then derived from the new dt1. Swapping the two lines
             ' would base the end date on the old month.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
 
