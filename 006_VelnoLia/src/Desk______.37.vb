@@ -219,7 +219,7 @@ Partial Public Class Desk전자충전관리
         Dim custcode As String
         ifp = fpS.ActiveRowIndex
         ' The handler acts only on a selected active row whose 시간표시 text starts with "배달약속".
-        If Not fpS.IsSelected(ifp, 0) Or drLEFT(fpS.Cells(ifp, ipz.pos("시간표시", True, True)).Text, 6) <> "배달약속" Then
+        If Not fpS.IsSelected(ifp, 0) Or drLEFT(fpS.Cells(ifp, ipz.pos("시간표시", True, True)).Text, 4) <> "배달약속" Then
             SIGN("거래처 지정을 할 수 없습니다.", 2, "취소", True, False, True)
             Exit Sub
         End If
