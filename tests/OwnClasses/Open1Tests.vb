@@ -147,4 +147,27 @@ Public Class Open1Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' DeskUpdater, opened as the desk's menu opens it, shows the check period's label in its label column and leaves
+    ''' the value cell beside it, the one its timer reads as the period, for the user's number.
+    ''' </summary>
+    <Fact>
+    Public Sub 업데이트창의_체크주기_이름이_값칸이_아닌_이름칸에_있다()
+        ProgramStart.LogIn()
+        Try
+            Dim f As DeskUpdater = CType(util.F독립폼관리(New DeskUpdater(), "", False, False), DeskUpdater)
+            Application.DoEvents()
+            Try
+                Assert.Empty(ProgramStart.Thrown)
+                Assert.Equal("체크 주기(초단위)", f.fps.Cells(4, 0).Text)
+                Assert.Equal("", f.fps.Cells(4, 1).Text)
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        Finally
+            ProgramStart.LogOut()
+        End Try
+    End Sub
+
 End Class
