@@ -233,7 +233,7 @@ Partial Public Class Desk서비스메신저
             hqx = "질문수정메신저전송"
             ' The question-edit timestamp is one hour ahead of the server clock, and hqp is
             ' blanked.
-            hqo = DTOC4(config.x서버시계.AddHours(1), False) & " " & drLEFT(Format(config.x서버시계.AddHours(1), "hh:mm:ss"), 5)
+            hqo = DTOC4(config.x서버시계.AddHours(1), False) & " " & drLEFT(Format(config.x서버시계.AddHours(1), "HH:mm:ss"), 5)
             hqp = ""
             hqv = tb질문.Text
             hqv = STRT(hqv, "600", "").Trim
