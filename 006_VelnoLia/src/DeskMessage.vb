@@ -290,7 +290,7 @@ Partial Public Class Desk서비스메신저
         hrl -= dt.Rows(0)(0) * 1000
 
         s학원명 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(773690)
-        s학원명 = (s학원명) + enOkNhWuVuCNOPbMVj.eaFkVdCf4(773724) & t1 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(773814)
+        s학원명 = (s학원명) + enOkNhWuVuCNOPbMVj.eaFkVdCf4(773724) & t1.Replace("'", "''") & enOkNhWuVuCNOPbMVj.eaFkVdCf4(773814)
 
         sSql = enOkNhWuVuCNOPbMVj.eaFkVdCf4(773820) & s학원명
 
