@@ -68,10 +68,13 @@ Partial Public Class DeskAspPermit
 
         Dim myConn As System.Data.OleDb.OleDbConnection
 
-        ' A thrown exception shows its message and returns, so a failed delete writes no log entry
-        ' and does no requery.
+        ' A thrown exception shows its message and returns, and so does a False result, so a failed
+        ' delete writes no log entry and does no requery.
         Try
-            UtilWebService.NoneQryHome(DELETESQL01, "")
+            If Not UtilWebService.NoneQryHome(DELETESQL01, "") Then
+                MsgBox("삭제하지 못했습니다.", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
