@@ -60,6 +60,11 @@ Partial Public Class DeskAspPermit
             MsgBox(ex.Message)
             Exit Sub
         End Try
+        ' A False result is a failed delete too: nothing is logged or reloaded.
+        If Not HTSQLBool Then
+            MsgBox("삭제하지 못했습니다.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         ' The log goes to the local database through config.ConnStr, not the host connection.
         Dim con As New OleDb.OleDbConnection(config.ConnStr)
