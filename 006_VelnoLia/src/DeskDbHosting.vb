@@ -534,6 +534,7 @@ Public Class DeskDbHosting
         Dim QRY As String : QRY = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(631032) & iNo
         Try
             Dim iResult As Boolean : iResult = UtilWebService.NoneQryHome(QRY, "")
+            If Not iResult Then MsgBox("삭제하지 못했습니다.", MsgBoxStyle.Critical) : Exit Sub
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
