@@ -261,4 +261,24 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' DeskCallTraffic's this-year button sets the range to the whole year of the program's clock, and the
+    ''' previous-year button then to the whole year before it.
+    ''' </summary>
+    <Fact>
+    Public Sub DeskCallTraffic_금년과_전년은_그해_전체를_고른다()
+        Dim f As New DeskCallTraffic
+        Try
+            Dim y As Integer = config.x가상시계.Year
+            Raise(f.bt금년, "OnClick", EventArgs.Empty)
+            Assert.Equal(New Date(y, 1, 1), f.dt1.Value.Date)
+            Assert.Equal(New Date(y, 12, 31), f.dt2.Value.Date)
+            Raise(f.bt전년, "OnClick", EventArgs.Empty)
+            Assert.Equal(New Date(y - 1, 1, 1), f.dt1.Value.Date)
+            Assert.Equal(New Date(y - 1, 12, 31), f.dt2.Value.Date)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
