@@ -70,8 +70,8 @@ Public Class SASIL
 
         gb사원출력범위.Text = config.SaName & "출력범위"
 
-        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "0101")
-        dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "-01-01")
+        dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
         dt2.MinDate = dt1.MinDate
         dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
         dt1.Format = DateTimePickerFormat.Custom
@@ -97,7 +97,7 @@ Public Class SASIL
         '---------------------------------------------------------------
         Dim EX As Exception
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
         Catch EX
         End Try
@@ -109,7 +109,7 @@ Public Class SASIL
         '---------------------------------------------------------------
         Dim EX As Exception
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value, False, 0)))
         Catch EX
         End Try
@@ -160,8 +160,8 @@ Public Class SASIL
         '---------------------------------------------------------------
         Dim EX As Exception
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "0101")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "1231")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch EX
         End Try
     End Sub
@@ -172,8 +172,8 @@ Public Class SASIL
         '---------------------------------------------------------------
         Dim EX As Exception
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "0101")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 2) & "1231")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch EX
         End Try
     End Sub
