@@ -85,10 +85,10 @@ Partial Public Class CustTeltaDex
 
     Private Sub bt금년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' Only the first two characters of the DTOC text are kept, and "0101" or "1231" is
-            ' appended to them before CTOD converts the result back.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "0101")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "1231")
+            ' The year (the first four characters of the DTOC text) is kept, and "-01-01" or
+            ' "-12-31" is appended to it before CTOD converts the result back.
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
 
         End Try
@@ -97,8 +97,8 @@ Partial Public Class CustTeltaDex
     Private Sub bt전년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             ' The year is taken from dt1 minus one, so each use moves one further year back.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "0101")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "1231")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch ex As Exception
 
         End Try
