@@ -171,15 +171,15 @@ Partial Public Class GURDAY
         dt2.CustomFormat = "yyyy.MM.dd dddd"
         ' MinDate is set before any value is assigned, because a DateTimePicker throws if its
         ' Value falls below MinDate.
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & ".01.01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
         If ck오늘.Checked = True Then
             dt1.Value = Today
             dt2.Value = Today
         Else
-            ' Takes the first six characters of the formatted date and appends "01" for the start,
+            ' Takes the first eight characters of the formatted date and appends "01" for the start,
             ' and uses ENDDAY for the end of the same month.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -191,7 +191,7 @@ Partial Public Class GURDAY
 
     Private Sub bt금월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
         End Try
@@ -199,7 +199,7 @@ Partial Public Class GURDAY
 
     Private Sub bt전월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
         End Try
@@ -242,10 +242,10 @@ Partial Public Class GURDAY
 
     Private Sub bt금년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            ' AddYears(0) leaves the date unchanged; the first two characters of the formatted
-            ' date are joined with "0101" and "1231" to give the start and end of the year.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "0101")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "1231")
+            ' AddYears(0) leaves the date unchanged; the first four characters of the formatted
+            ' date are joined with "-01-01" and "-12-31" to give the start and end of the year.
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
@@ -254,8 +254,8 @@ Partial Public Class GURDAY
         Try
             ' As in bt전월, dt1 moves back a year first, and dt2 is then built from the new dt1, so
             ' both fall in the same earlier year.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "0101")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "1231")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
