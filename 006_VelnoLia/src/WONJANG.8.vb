@@ -431,7 +431,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Does nothing until arwn is set. When checked it sets both pickers to today. When unchecked
-    ''' it spans the month of x가상시계, taking the first six characters of DTOC output and appending
+    ''' it spans the month of x가상시계, taking the first eight characters of DTOC output and appending
     ''' "01", with ENDDAY giving the last day.
     ''' </summary>
     Private Sub asfy(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
@@ -440,13 +440,13 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
         dt1.CustomFormat = "yyyy년 M월 d일 dddd"
         dt2.Format = DateTimePickerFormat.Custom
         dt2.CustomFormat = "yyyy년 M월 d일 dddd"
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "1" & "1")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
         If ck오늘.Checked Then
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -491,7 +491,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     Private Sub asgc(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
 
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & ("01"))
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & ("01"))
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
             Exit Sub
@@ -506,7 +506,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     Private Sub asgd(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전월.Click
 
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & ("01"))
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & ("01"))
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
             Exit Sub
@@ -533,13 +533,13 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' Builds both ends from the first two characters of DTOC output for x가상시계 followed by fixed
+    ''' Builds both ends from the first four characters of DTOC output for x가상시계 followed by fixed
     ''' suffixes, and a failed conversion is swallowed.
     ''' </summary>
     Private Sub asgf(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "0001")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "1231")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
             Exit Sub
         End Try
@@ -551,8 +551,8 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' </summary>
     Private Sub asgg(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전년.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "0001")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "1231")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch ex As Exception
             Exit Sub
         End Try
