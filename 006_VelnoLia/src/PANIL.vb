@@ -105,8 +105,8 @@ Public Class PANIL
         cb거래처정렬.DataSource = NTXSEL("", -1, "", "")
         cb거래처정렬.MaxDropDownItems = 20
 
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "0101")
-        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
+        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
         dt2.MinDate = dt1.MinDate : dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
 
         dt1.Format = DateTimePickerFormat.Custom
@@ -906,13 +906,13 @@ Public Class PANIL
         dt2.Format = DateTimePickerFormat.Custom
         dt2.CustomFormat = "yyyy年MM月dd日"
 
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "0101")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
         If ck오늘.Checked Then
             dt1.Value = Today()
             dt2.Value = Today()
         Else
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -943,7 +943,7 @@ Public Class PANIL
 
     Private Sub bt금월_Click(ByVal 보내는側 As System.Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As System.Exception
 
@@ -952,7 +952,7 @@ Public Class PANIL
 
     Private Sub bt전월_Click(ByVal 보내는側 As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch ex As System.Exception
 
@@ -971,8 +971,8 @@ Public Class PANIL
 
     Private Sub bt금년_Click(ByVal 보내는側 As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "0101")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "1231")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As System.Exception
 
         End Try
@@ -980,8 +980,8 @@ Public Class PANIL
 
     Private Sub bt전년_Click(ByVal 보내는側 As System.Object, ByVal e As System.EventArgs) Handles bt전년.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "0101")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "1231")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch ex As System.Exception
 
         End Try
