@@ -392,13 +392,13 @@ Partial Public Class J_CustTeltaDex1906
 	End Sub
 
 	''' <summary>
-	''' The first six characters of the formatted clock date plus "01" are parsed as the month
+	''' The first eight characters of the formatted clock date plus "01" are parsed as the month
 	''' start, and ENDDAY gives the month end.
 	''' </summary>
 	Private Sub bt금월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
 
 		Try
-			dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+			dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
 			dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
 		Catch ex As Exception
 		End Try
@@ -408,7 +408,7 @@ Partial Public Class J_CustTeltaDex1906
 		Try
 			' dt1 moves first and dt2 is derived from the new dt1, so the order of these two lines
 			' matters.
-			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
 			dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
 		Catch ex As Exception
 		End Try
@@ -456,10 +456,10 @@ Partial Public Class J_CustTeltaDex1906
 	Private Sub bt금년_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
 		Try
-			' The first two characters of the formatted date are joined with "0101" and "1231" to
+			' The first four characters of the formatted date are joined with "-01-01" and "-12-31" to
 			' form the year bounds.
-			dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "0101")
-			dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "1231")
+			dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+			dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
 
 		Catch ex As Exception
 		End Try
@@ -469,8 +469,8 @@ Partial Public Class J_CustTeltaDex1906
 
 		Try
 			' As in the previous-month button, dt2 relies on dt1 already having moved.
-			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "0101")
-			dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "1231")
+			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+			dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
 
 		Catch ex As Exception
 		End Try
