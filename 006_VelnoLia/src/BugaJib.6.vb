@@ -398,10 +398,10 @@ Partial Public Class BugaJib
     End Sub
     Private Sub bt금월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            ' The month comes from the first 6 characters of DTOC of x가상시계 plus "01", and the end
+            ' The month comes from the first 8 characters of DTOC of x가상시계 plus "01", and the end
             ' date from ENDDAY. Any failure is swallowed, leaving the dates as they were or only
             ' partly set.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계)))
         Catch ex As Exception
         End Try
@@ -409,7 +409,7 @@ Partial Public Class BugaJib
     Private Sub bt전월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Try
             ' dt2 is derived from dt1 after it moves, so dt1 must be set first.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1)), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1)), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value)))
         Catch ex As Exception
         End Try
@@ -445,10 +445,10 @@ Partial Public Class BugaJib
     End Sub
     Private Sub bt금년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            ' Both dates use the first two characters of DTOC with False and 0, followed by "0101"
-            ' and "1231".
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "0101")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "1231")
+            ' Both dates use the first four characters of DTOC with False and 0, followed by "-01-01"
+            ' and "-12-31".
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
