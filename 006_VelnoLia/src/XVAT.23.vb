@@ -191,10 +191,10 @@ Partial Public Class XVAT
     End Sub
     Private Sub bt금월_Click(sender As System.Object, e As System.EventArgs) Handles bt금월.Click
         Try
-            ' Start is the first six characters of the date text followed by 01; end comes from
+            ' Start is the first eight characters of the date text followed by 01; end comes from
             ' util.ENDDAY; any exception is swallowed, which can leave only the first picker
             ' changed.
-            dt거래검색1.Value = util.CTOD(util.drLEFT(util.DTOC(x가상시계, False, 0), 6) & "01")
+            dt거래검색1.Value = util.CTOD(util.drLEFT(util.DTOC(x가상시계, False, 0), 8) & "01")
             dt거래검색2.Value = util.CTOD(util.ENDDAY(util.DTOC(x가상시계, False, 0)))
         Catch ex As Exception
 
@@ -204,7 +204,7 @@ Partial Public Class XVAT
         Try
             ' Steps back one month from the current start: 15 March gives 1 February, and the end
             ' is derived from that new start.
-            dt거래검색1.Value = util.CTOD(util.drLEFT(util.DTOC(dt거래검색1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt거래검색1.Value = util.CTOD(util.drLEFT(util.DTOC(dt거래검색1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt거래검색2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt거래검색1.Value, False, 0)))
         Catch ex As Exception
 
