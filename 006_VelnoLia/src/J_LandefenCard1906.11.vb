@@ -254,7 +254,7 @@ Partial Public Class J_LandefenCard1906
 
         Dim ex As Exception
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value, False, 0)))
         Catch ex
         End Try
