@@ -86,7 +86,7 @@ Partial Public Class Tio전표찾기
         ' The stamp is the server clock's date, weekday and time followed by 최종시각.
         Dim 최종시각1 As String = _
             DTOC(x서버시계, False, 0) & " " & YOIL(x서버시계, False) & " " & _
-            Format(x서버시계, "HH:NN:SS") & 최종시각
+            Format(x서버시계, "HH:mm:ss") & 최종시각
 
         ' The result has the form "date weekday time/xID/host", stored in TEMP1 of every copied
         ' row.
