@@ -200,7 +200,7 @@ Friend Class MainStart
         StatProgress("호스트 시계 읽어오기...", 3)
         ' ReadyHost시계 sets x서버시계 on every path, so x시작시각 below always has a value.
         ReadyHost시계()
-        x시작시각 = Format(x서버시계, "HH:NN:SS")
+        x시작시각 = Format(x서버시계, "HH:mm:ss")
         StatProgress("기초DB 호스트,경로 읽기...", 5)
 
         ' Only the first character of cMainParameter is passed to GetDBconfig.
