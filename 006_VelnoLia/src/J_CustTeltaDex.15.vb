@@ -161,7 +161,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
                 ' bigo2 is stored as lines in this order: 거래처 with the virtual clock's date and
                 ' time, remk_s, the SSL memo (both empty here), 부가세, the user ID, the employee
                 ' code and the account text.
-                .Item("bigo2") = 거래처 & " " & util.DTOC(config.x가상시계, False, 0) & " " & Format(config.x가상시계, "hh:nn:ss") & vbCrLf &
+                .Item("bigo2") = 거래처 & " " & util.DTOC(config.x가상시계, False, 0) & " " & Format(config.x가상시계, "HH:mm:ss") & vbCrLf &
 remk_s & vbCrLf &
 SSL관련임시메모 & vbCrLf &
 부가세 & vbCrLf &
