@@ -60,7 +60,7 @@ Partial Public Class XMEMO_editNew
         ' WDATETIME is the DTOC4 date, a space, and the first five characters of the formatted
         ' time. The title code below slices characters 1–10 as the date and 12–16 as the time,
         ' so DTOC4 must yield exactly ten characters.
-        Dim WDATETIME As String = util.DTOC4(config.x서버시계, False) & " " & util.drLEFT(Format(config.x서버시계, "hh:nn:ss"), 5)
+        Dim WDATETIME As String = util.DTOC4(config.x서버시계, False) & " " & util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
 
 
         Dim strSQL1 As String
