@@ -223,7 +223,7 @@ Partial Public Class SMS_kt
             End If
         End If
 
-        cdatetimeFormat = Format(Now, "yy/mm/dd hh:nn:ss ")
+        cdatetimeFormat = Format(Now, "yy/MM/dd HH:mm:ss ")
         str조작상태 = cdatetimeFormat & " " & str조작상태
 
 
