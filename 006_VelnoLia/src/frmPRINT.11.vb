@@ -190,7 +190,7 @@ Partial Public Class frmPRINT
                       "&toFaxNo=" & "" & _
                       "&msg=" & System.Web.HttpUtility.UrlEncode(ORI_MSG)
 
-        Call System.Diagnostics.Process.Start("http://www.easyfax.co.kr/api/open_api_console/open_api/", LINK_URL)
+        Call System.Diagnostics.Process.Start("http://www.easyfax.co.kr/api/open_api_console/open_api/" & LINK_URL)
 
     End Sub
 
