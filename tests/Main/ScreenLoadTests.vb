@@ -81,6 +81,20 @@ Public Class ScreenLoadTests
         End Try
     End Sub
 
+    ''' <summary>SASIL's 금년 button spans the whole year of the program's clock, from 1 January to 31 December.</summary>
+    <Fact>
+    Public Sub SASIL_금년을_누르면_올해_전체가_된다()
+        Dim f As SASIL = CType(Open("SASIL"), SASIL)
+        Try
+            f.bt금년.PerformClick()
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal(New Date(config.x가상시계.Year, 1, 1), f.dt1.Value)
+            Assert.Equal(New Date(config.x가상시계.Year, 12, 31), f.dt2.Value)
+        Finally
+            Done(f)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' EMLIST stores its two options when it closes ("Y" for a checked box) and ticks them again when it opens: a
     ''' ticked 소계표시 comes back ticked.
