@@ -416,8 +416,8 @@ Public Class ASP_log
 
 	Private Sub bt금년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
 		Try
-			dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "/01/01")
-			dt2.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 2) & "/12/31")
+			dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+			dt2.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 4) & "-12-31")
 		Catch e1 As Exception
 		End Try
 	End Sub
@@ -427,8 +427,8 @@ Public Class ASP_log
 	''' </summary>
 	Private Sub bt전년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전년.Click
 		Try
-			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "/01/01")
-			dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "/12/31")
+			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+			dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
 		Catch e1 As Exception
 		End Try
 	End Sub
