@@ -359,8 +359,8 @@ Partial Public Class BelteVex6
         Try
             ' AddYears(0) leaves the date unchanged; the leading year text from DTOC is joined
             ' with the first and last day of the year.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) + "/1/1")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) + "/12/31")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) + "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) + "-12-31")
         Catch ex As Exception
         End Try
     End Sub
@@ -369,8 +369,8 @@ Partial Public Class BelteVex6
         Try
             ' Goes back a year from the current start, and dt2 takes the end of that same year
             ' from the new dt1.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) + "/1/1")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) + "/12/31")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) + "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) + "-12-31")
         Catch ex As Exception
         End Try
     End Sub
