@@ -444,10 +444,10 @@ Partial Public Class GURMAN
 
     Private Sub vbi(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            ' The leading two characters of the DTOC text, followed by month 1 and day 1, give the
+            ' The leading four characters of the DTOC text, followed by -01 and -01, give the
             ' first day of the year; AddYears(0) leaves the clock date unchanged.
-            dt1.Value = util.CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) + "1" + "1")
-            dt2.Value = util.CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) + "12" + "31")
+            dt1.Value = util.CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) + "-01" + "-01")
+            dt2.Value = util.CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) + "-12" + "-31")
         Catch ex As Exception
         End Try
     End Sub
@@ -456,9 +456,9 @@ Partial Public Class GURMAN
         Try
             ' Steps back one year from the current dt1, so repeated clicks move one year each
             ' time.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 2) + "1" + "1")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 4) + "-01" + "-01")
             ' Reads the year from the dt1 just set, so dt2 closes the same year on 12/31.
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 2) + "12" + "31")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 4) + "-12" + "-31")
         Catch ex As Exception
         End Try
     End Sub
