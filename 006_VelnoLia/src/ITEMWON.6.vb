@@ -242,8 +242,8 @@ Partial Public Class ITEMWON
 
     Private Sub bt금년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 2) + "0101")
-            Me.dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 2) + "1231")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 4) + "-01-01")
+            Me.dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 4) + "-12-31")
         Catch ex As Exception
         End Try
     End Sub
@@ -251,8 +251,8 @@ Partial Public Class ITEMWON
     Private Sub bt전년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전년.Click
         Try
             ' dt2 on the next line reads this new dt1, so the order matters.
-            Me.dt1.Value = CTOD(drLEFT(DTOC(Me.dt1.Value.AddYears(-1)), 2) + "0101")
-            Me.dt2.Value = CTOD(drLEFT(DTOC(Me.dt1.Value), 2) + "1231")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(Me.dt1.Value.AddYears(-1)), 4) + "-01-01")
+            Me.dt2.Value = CTOD(drLEFT(DTOC(Me.dt1.Value), 4) + "-12-31")
 
         Catch ex As Exception
         End Try
