@@ -40,10 +40,10 @@ Partial Public Class J_LandefenCard1906
 	End Sub
 	Private Sub 금년설정(ByVal sender As Object, ByVal e As System.EventArgs)
 		Try
-			' Builds the range from the first two characters of the formatted clock date, followed
-			' by "0101" for the start and "1231" for the end.
-			dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 2) & ("0101"))
-			dt2.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 2) & ("1231"))
+			' Builds the range from the first four characters of the formatted clock date, followed
+			' by "-01-01" for the start and "-12-31" for the end.
+			dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 4) & ("-01-01"))
+			dt2.Value = CTOD(drLEFT(DTOC(config.x가상시계.AddYears(0), False, 0), 4) & ("-12-31"))
 		Catch msgg As Exception
 		End Try
 	End Sub
@@ -51,10 +51,10 @@ Partial Public Class J_LandefenCard1906
 	Private Sub 전년설정(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim Msgg As Exception
 		Try
-			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & ("0101"))
+			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & ("-01-01"))
 			' Reads dt1 after the line above has already moved it back a year, so both dates use
 			' that earlier year. Swapping the two lines would break this.
-			dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & ("1231"))
+			dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & ("-12-31"))
 		Catch Msgg
 
 		End Try
