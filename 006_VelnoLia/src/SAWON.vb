@@ -362,13 +362,13 @@ Public Class SAWON
         End Try
     End Sub
     ''' <summary>
-    ''' Builds 1 January and 31 December of x가상시계's year. The year is taken from the first two
+    ''' Builds 1 January and 31 December of x가상시계's year. The year is taken from the first four
     ''' characters of its DTOC text.
     ''' </summary>
     Private Sub bt금년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 2) + "/01/01")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 2) + "/12/31")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 4) + "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0)), 4) + "-12-31")
         Catch ee As Exception
         End Try
     End Sub
@@ -380,8 +380,8 @@ Public Class SAWON
 
         Dim ee As Exception
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1)), 2) + "/01/01")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value), 2) + "/12/31")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1)), 4) + "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value), 4) + "-12-31")
         Catch ee
         End Try
     End Sub
