@@ -541,7 +541,7 @@ Public Class SERIM
 
     Private Sub bt금년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC((x가상시계).AddYears(0), False, 0), 2) & "/01/01")
+            dt1.Value = CTOD(drLEFT(DTOC((x가상시계).AddYears(0), False, 0), 4) & "-01-01")
             dt2.Value = CTOD(drLEFT(DTOC((x가상시계).AddYears(0), False, 0), 2) & "")
         Catch eX As Exception
         End Try
@@ -550,7 +550,7 @@ Public Class SERIM
     Private Sub bt전년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전년.Click
         Dim eX As Exception
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "/01/01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
             dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "")
         Catch eX
         End Try
