@@ -116,8 +116,8 @@ Public Class 진행그래프테스트
 
     Private Sub bt금년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "/01/01")
-            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "/12/31")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
 
         End Try
@@ -127,8 +127,8 @@ Public Class 진행그래프테스트
         Try
             ' Like 전월, this steps back from dt1 so repeated clicks go further back, and dt2 reuses
             ' the year of the new dt1.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "/01/01")
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) & "/12/31")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
         Catch ex As Exception
 
         End Try
