@@ -286,7 +286,7 @@ Public Class DeskCallTraffic
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "-01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 7) & "-01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
 
@@ -299,9 +299,9 @@ Public Class DeskCallTraffic
 
     Private Sub bt금월_Click(sender As System.Object, e As System.EventArgs) Handles bt금월.Click
         Try
-            ' Uses the month of x가상시계, not of dt1: the first day is the first six characters of
+            ' Uses the month of x가상시계, not of dt1: the first day is the first seven characters of
             ' DTOC plus "-01", and the last day comes from ENDDAY.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "-01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 7) & "-01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
         End Try
@@ -313,7 +313,7 @@ Public Class DeskCallTraffic
         Try
             ' dt2 is derived from the already moved dt1, so the order of these two assignments
             ' matters.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "-01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 7) & "-01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
         End Try
