@@ -425,10 +425,10 @@ Partial Public Class DeskTeltaDex
 
     Private Sub bt금월_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt금월.Click
         Try
-            ' Builds the first day of the month by taking the first six characters of
+            ' Builds the first day of the month by taking the first eight characters of
             ' config.x가상시계's DTOC string and appending "01". Any parse error is swallowed and
             ' leaves the dates unchanged.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
         Catch ex As Exception
 
@@ -440,7 +440,7 @@ Partial Public Class DeskTeltaDex
             ' Steps back from the current dt1, not from today, so each click moves one more month
             ' back. dt2 is then derived from the new dt1, which makes the order of these two lines
             ' matter.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
         End Try
