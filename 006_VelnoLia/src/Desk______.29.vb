@@ -275,8 +275,8 @@ Partial Public Class Desk전자충전관리
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yyyy-MM-dd"
 
-        ' Auto-refresh starts checked exactly when its checkbox is visible.
-        ck자동갱신.Checked = ck자동갱신.Visible
+        ' Auto refresh starts checked.
+        ck자동갱신.Checked = True
         cb자주사용.DataSource = 클래스_답변모음.QNA단답형DB(True, 116)
 
         F칼럼설정()
