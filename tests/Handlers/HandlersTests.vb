@@ -281,4 +281,24 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' SAWON's this-year button sets the range to the whole year of the program's clock, and the previous-year
+    ''' button then to the whole year before it.
+    ''' </summary>
+    <Fact>
+    Public Sub SAWON_금년과_전년은_그해_전체를_고른다()
+        Dim f As New SAWON
+        Try
+            Dim y As Integer = config.x가상시계.Year
+            Raise(f.bt금년, "OnClick", EventArgs.Empty)
+            Assert.Equal(New Date(y, 1, 1), f.dt1.Value.Date)
+            Assert.Equal(New Date(y, 12, 31), f.dt2.Value.Date)
+            Raise(f.bt전년, "OnClick", EventArgs.Empty)
+            Assert.Equal(New Date(y - 1, 1, 1), f.dt1.Value.Date)
+            Assert.Equal(New Date(y - 1, 12, 31), f.dt2.Value.Date)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
