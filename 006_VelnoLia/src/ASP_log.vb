@@ -355,14 +355,14 @@ Public Class ASP_log
                 dt2.Format = DateTimePickerFormat.Custom : dt2.CustomFormat = "yyyy/MM/dd"
                 ' MinDate is January 1 of config.svSTARTYEAR. A later Value earlier than this
                 ' raises an exception.
-                dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) & "/01/01")
+                dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) & "-01-01")
                 dt2.MinDate = dt1.MinDate
 
                 If .ck오늘.Checked = True Then
                     .dt1.Value = Today
                     .dt2.Value = Today
                 Else
-                    .dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계, False, 0), 6) & "/01")
+                    .dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계, False, 0), 8) & "01")
                     .dt2.Value = CTOD(ENDDAY(DTOC(config.x가상시계, False, 0)))
                 End If
             End With
@@ -380,7 +380,7 @@ Public Class ASP_log
 	''' </summary>
 	Private Sub bt금월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금월.Click
 		Try
-			dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계, False, 0), 6) & "/01")
+			dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계, False, 0), 8) & "01")
 			dt2.Value = CTOD(ENDDAY(DTOC(config.x가상시계, False, 0)))
 		Catch ex As Exception
 		End Try
@@ -393,7 +393,7 @@ Public Class ASP_log
 	''' </summary>
 	Private Sub bt전월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
 		Try
-			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "/01")
+			dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
 			dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
 		Catch e1 As Exception
 		End Try
