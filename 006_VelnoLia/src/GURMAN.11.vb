@@ -365,7 +365,7 @@ Partial Public Class GURMAN
 
         ' MinDate is the first day of the year built from svSTARTYEAR and is shared by both
         ' pickers. It is set before Value, so the assignments below are checked against it.
-        dt1.MinDate = util.CTOD(util.drSTR(svSTARTYEAR, 4) + "1" + "1")
+        dt1.MinDate = util.CTOD(util.drSTR(svSTARTYEAR, 4) + "-01" + "-01")
         dt2.MinDate = dt1.MinDate
 
         ' 오늘로 선택 후 해제하면 날짜 변경
@@ -375,9 +375,9 @@ Partial Public Class GURMAN
             dt1.Value = Today
             dt2.Value = Today
         Else
-            ' On untick, the period becomes the whole month of x가상시계: the first six characters of
-            ' its DTOC text plus "1" give day one, and ENDDAY gives the last day.
-            dt1.Value = util.CTOD(util.drLEFT(DTOC(x가상시계, False, 0), 6) + "1")
+            ' On untick, the period becomes the whole month of x가상시계: the first eight characters of
+            ' its DTOC text plus "01" give day one, and ENDDAY gives the last day.
+            dt1.Value = util.CTOD(util.drLEFT(DTOC(x가상시계, False, 0), 8) + "01")
             dt2.Value = util.CTOD(util.ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -392,7 +392,7 @@ Partial Public Class GURMAN
         ' Any exception from the conversion or from a date outside the picker range is swallowed,
         ' and the click then has no further effect.
         Try
-            dt1.Value = util.CTOD(drLEFT((DTOC(x가상시계, False, 0)), 6) + "1")
+            dt1.Value = util.CTOD(drLEFT((DTOC(x가상시계, False, 0)), 8) + "01")
             dt2.Value = util.CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
         End Try
@@ -402,7 +402,7 @@ Partial Public Class GURMAN
         Try
             ' The step back is taken from the current dt1, not from the clock, so repeated clicks
             ' walk back one month at a time.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 6) + "1")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 8) + "01")
             ' dt2 must be computed after dt1 changes, because ENDDAY is taken from the new dt1.
             ' That gives the last day of the earlier month, 28 to 31 days as appropriate.
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value, False, 0)))
