@@ -73,13 +73,13 @@ Public Class GurBeltevex
         Me.dt1.CustomFormat = "yyyy.MM.dd"
         Me.dt2.Format = DateTimePickerFormat.Custom
         Me.dt2.CustomFormat = "yyyy.MM.dd"
-        Me.dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "1231")
+        Me.dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "-12-31")
         Me.dt2.MinDate = Me.dt1.MinDate
         If ck오늘.Checked Then
             Me.dt1.Value = Today
             Me.dt2.Value = Today
         Else
-            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) + "01")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) + "01")
             Me.dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -91,7 +91,7 @@ Public Class GurBeltevex
 
     Private Sub bt금월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) + "01")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) + "01")
             Me.dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
         End Try
@@ -99,7 +99,7 @@ Public Class GurBeltevex
 
     Private Sub bt전월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Try
-            Me.dt1.Value = CTOD(drLEFT(DTOC(Me.dt1.Value.AddMonths(-1), False, 0), 6) + "01")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(Me.dt1.Value.AddMonths(-1), False, 0), 8) + "01")
             Me.dt2.Value = CTOD(ENDDAY(DTOC(Me.dt1.Value, False, 0)))
         Catch ex As Exception
         End Try
