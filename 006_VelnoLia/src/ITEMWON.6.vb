@@ -161,7 +161,7 @@ Partial Public Class ITEMWON
         Me.dt2.CustomFormat = "yyyy년MM월dd일"
 
         ' MinDate is set before Value because a Value earlier than MinDate raises an exception.
-        Me.dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "0101")
+        Me.dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "-01-01")
         Me.dt2.MinDate = Me.dt1.MinDate
 
         ' Checked gives a one-day range on the real current date; unchecked gives the month of
@@ -171,7 +171,7 @@ Partial Public Class ITEMWON
             Me.dt1.Value = Today
             Me.dt2.Value = Today
         Else
-            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 6) + "01")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 8) + "01")
             Me.dt2.Value = CTOD(ENDDAY(DTOC(x가상시계)))
         End If
     End Sub
@@ -185,7 +185,7 @@ Partial Public Class ITEMWON
         Try
             ' Any exception, for example a date below MinDate, is swallowed and the pickers keep
             ' their old values.
-            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 6) + "01")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 8) + "01")
             Me.dt2.Value = CTOD(ENDDAY(DTOC(x가상시계)))
         Catch ex As Exception
         End Try
@@ -195,7 +195,7 @@ Partial Public Class ITEMWON
         Try
 
             ' dt2 is computed from the already updated dt1, so this line must run first.
-            Me.dt1.Value = CTOD(drLEFT(DTOC(Me.dt1.Value.AddMonths(-1)), 6) + "01")
+            Me.dt1.Value = CTOD(drLEFT(DTOC(Me.dt1.Value.AddMonths(-1)), 8) + "01")
             Me.dt2.Value = CTOD(ENDDAY(DTOC(Me.dt1.Value)))
 
 
