@@ -176,12 +176,12 @@ Public Class SAWON
 
         ' The earliest selectable date is 1 January of svSTARTYEAR. Both pickers share this limit,
         ' and DateTimePicker throws when Value is set below MinDate.
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "/01/01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "-01-01")
 
         ' The default range is the month of x가상시계, the program clock, not the system date. The
-        ' start comes from CTOD of the leading part of its DTOC text plus /01, and the end from
+        ' start comes from CTOD of the leading part of its DTOC text plus 01, and the end from
         ' ENDDAY.
-        dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 6) + "/01")
+        dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 8) + "01")
         dt2.MinDate = dt1.MinDate
         dt2.Value = CTOD(ENDDAY(DTOC(x가상시계)))
 
@@ -281,14 +281,14 @@ Public Class SAWON
         dt2.Format = DateTimePickerFormat.Custom
         dt2.CustomFormat = "yyyy年M月d日"
 
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "/01/01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "-01-01")
         dt2.MinDate = dt1.MinDate
 
         If ck오늘.Checked Then
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 6) + "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 8) + "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계)))
         End If
     End Sub
@@ -306,7 +306,7 @@ Public Class SAWON
     ''' </summary>
     Private Sub bt금월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 6) + "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계), 8) + "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계)))
         Catch ee As Exception
         End Try
@@ -319,7 +319,7 @@ Public Class SAWON
     Private Sub bt전월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Dim ee As Exception
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1)), 6) + "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1)), 8) + "01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value)))
         Catch ee
         End Try
