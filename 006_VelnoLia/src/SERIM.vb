@@ -71,8 +71,8 @@ Public Class SERIM
         End If
         cb거래처정렬.DataSource = NTXSEL("J_CUST2", -1, "", "")
         cb거래처정렬.MaxDropDownItems = 20
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "/01/01")
-        dt1.Value = CTOD((drLEFT(DTOC(x가상시계, False, 0), 6) & "/01"))
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
+        dt1.Value = CTOD((drLEFT(DTOC(x가상시계, False, 0), 8) & "01"))
         dt2.MinDate = dt1.MinDate
         dt2.Value = CTOD(ENDDAY((DTOC(x가상시계, False, 0))))
         dt1.Format = DateTimePickerFormat.Custom
@@ -474,13 +474,13 @@ Public Class SERIM
         dt2.Format = DateTimePickerFormat.Custom
         dt2.CustomFormat = "yyyy년MM월dd일"
 
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "/01/01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
         If ck오늘.Checked Then
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = CTOD((drLEFT(DTOC(x가상시계, False, 0), 6) & "/01"))
+            dt1.Value = CTOD((drLEFT(DTOC(x가상시계, False, 0), 8) & "01"))
             dt2.Value = CTOD(ENDDAY((DTOC(x가상시계, False, 0))))
         End If
 
@@ -513,7 +513,7 @@ Public Class SERIM
 
     Private Sub bt금월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch eX As Exception
         End Try
@@ -523,7 +523,7 @@ Public Class SERIM
     Private Sub bt전월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Dim eX As Exception
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch eX
         End Try
