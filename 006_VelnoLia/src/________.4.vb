@@ -36,14 +36,14 @@ Public Class 진행그래프테스트
         Me.dt2.Format = DateTimePickerFormat.Custom
         Me.dt2.CustomFormat = "yyyy/MM/dd"
 
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "/01/01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
 
         If ck오늘.Checked Then
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
 
@@ -58,7 +58,7 @@ Public Class 진행그래프테스트
         Try
             ' Fills in the month that contains x가상시계. Any exception is swallowed, so assignments
             ' already made stay in place.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
 
@@ -70,7 +70,7 @@ Public Class 진행그래프테스트
             ' Steps back from the current dt1, not from the clock, so each click moves one more
             ' month back. dt2 is worked out from the new dt1, so these two lines must stay in this
             ' order.
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "/01")
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
 
