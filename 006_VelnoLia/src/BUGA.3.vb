@@ -46,9 +46,9 @@ Partial Public Class BUGA
             이전년도 = cYY4(yy - 1) & "-10" : 이후년도 = cYY4(yy - 1) & "-12"
         End If
 
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "0101")
-        ' The first six characters of the DTOC text plus "01" give the first day of x가상시계's month.
-        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
+        ' The first eight characters of the DTOC text plus "01" give the first day of x가상시계's month.
+        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
         dt2.MinDate = dt1.MinDate
         dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         dt1.Format = DateTimePickerFormat.Custom : dt1.CustomFormat = "yyyy-MM-dd"
