@@ -357,8 +357,8 @@ Partial Public Class CHOGE
 
         ' Both pickers share a minimum of January 1 of svSTARTYEAR; the default range runs from
         ' the first day of x가상시계's month to the day ENDDAY returns for it.
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "0101")
-        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
+        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
         dt2.MinDate = dt1.MinDate : dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
 
         dt1.Format = DateTimePickerFormat.Custom
