@@ -15,17 +15,17 @@ Partial Public Class CHUNGU
         ' Both pickers get January 1 of the configured start year as their lower bound. A later
         ' Value below this bound raises an exception, which the button handlers' empty Catch
         ' blocks swallow, leaving the dates as they were.
-        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "/01/01")
+        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
 
         ' Checked gives a one-day range on the real clock's date. Unchecked gives the month
-        ' containing config.x가상시계: the first six characters of its DTOC text plus "/01" for the
+        ' containing config.x가상시계: the first eight characters of its DTOC text plus "01" for the
         ' start, and ENDDAY of that text for the end.
         If ck오늘.Checked = True Then
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계), 6) & "/01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계)))
         End If
 
