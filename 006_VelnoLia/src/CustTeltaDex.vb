@@ -362,7 +362,7 @@ Partial Public Class CustTeltaDex
 
     Private Sub bt금월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            dt1.Value = CTOD(lormeLia.util.drLEFT(lormeLia.util.DTOC(config.x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(lormeLia.util.drLEFT(lormeLia.util.DTOC(config.x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(lormeLia.util.ENDDAY(lormeLia.util.DTOC(config.x가상시계, False, 0)))
         Catch ex As Exception
         End Try
@@ -372,7 +372,7 @@ Partial Public Class CustTeltaDex
         Dim ex As Exception
 
         Try
-            dt1.Value = CTOD(lormeLia.util.drLEFT(lormeLia.util.DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01")
+            dt1.Value = CTOD(lormeLia.util.drLEFT(lormeLia.util.DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01")
             dt2.Value = CTOD(lormeLia.util.ENDDAY(lormeLia.util.DTOC(dt1.Value, False, 0)))
         Catch ex
         End Try
