@@ -97,7 +97,7 @@ Partial Public Class DEPART
 
         ' Day 1 of the end date's month minus one day is the previous month's last day; an end
         ' date in May gives April 30.
-        Dim 이달1일 As Date = util.CTOD(util.YEAR4(util.drLEFT(dzw, 6) & "01")) '이달 1일
+        Dim 이달1일 As Date = util.CTOD(util.YEAR4(util.drLEFT(dzw, 8) & "01")) '이달 1일
         지점전표시작일자 = util.DTOC(이달1일.AddDays(-1), False, 0) '지난달 마지막일
 
         If Not MainUt.JEGOCHECK(Nothing, Nothing) Then
@@ -320,7 +320,7 @@ Partial Public Class DEPART
         dt2.CustomFormat = "yyyy년 MM월 dd일  ddd"
 
         ' Both pickers reject dates before January 1 of the configured start year.
-        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "0101")
+        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
 
         If ck오늘.Checked Then
@@ -329,7 +329,7 @@ Partial Public Class DEPART
 
         Else
             ' Unchecked, the range is the first to the last day of the 가상시계 month.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
         End If
     End Sub
