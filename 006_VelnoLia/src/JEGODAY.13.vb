@@ -167,9 +167,9 @@ Partial Public Class JEGODAY
             dt1.Value = Today
             dt2.Value = Today
         Else
-            ' The month start is the first six characters of the DTOC text followed by "01"; the
+            ' The month start is the first eight characters of the DTOC text followed by "01"; the
             ' end comes from ENDDAY on the same text.
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -183,7 +183,7 @@ Partial Public Class JEGODAY
         ' A conversion error is swallowed, so the pickers may keep their old values or be only
         ' partly updated.
         Try
-            dt1.Value = CTOD(DRLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(DRLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         Catch ex As Exception
 
@@ -216,7 +216,7 @@ Partial Public Class JEGODAY
 
 
             ' dt1 is set first, so dt2's month end is worked out from the new dt1.
-            dt1.Value = CTOD((DRLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) & "01"))
+            dt1.Value = CTOD((DRLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & "01"))
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
         Catch ex As Exception
         End Try
@@ -236,10 +236,10 @@ Partial Public Class JEGODAY
 
     Private Sub GET금년(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            ' AddYears(0) leaves the date unchanged. The first two characters of the DTOC text are
-            ' joined to "0101" and "1231".
-            dt1.Value = CTOD(DRLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "0101")
-            dt2.Value = CTOD(DRLEFT(DTOC(x가상시계.AddYears(0), False, 0), 2) & "1231")
+            ' AddYears(0) leaves the date unchanged. The four-digit year of the DTOC text is joined
+            ' to "-01-01" and "-12-31".
+            dt1.Value = CTOD(DRLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(DRLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
         Catch ex As Exception
         End Try
     End Sub
@@ -247,8 +247,8 @@ Partial Public Class JEGODAY
     Private Sub GET전년(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전년.Click
         Try
             ' dt2 reads the new dt1, so this order must stay as it is.
-            dt1.Value = CTOD(DRLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) & "0101")
-            dt2.Value = CTOD(DRLEFT(DTOC(dt1.Value, False, 0), 2) & "1231")
+            dt1.Value = CTOD(DRLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
+            dt2.Value = CTOD(DRLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")
 
         Catch ex As Exception
         End Try
