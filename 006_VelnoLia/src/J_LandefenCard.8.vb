@@ -322,10 +322,10 @@ Partial Public Class J_LandefenCard
 
     Private Sub bt금월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            ' The first six characters of the formatted clock date plus 01 give the first of the
+            ' The first eight characters of the formatted clock date plus 01 give the first of the
             ' month; util.ENDDAY gives the last day, and any failure is swallowed, leaving the
             ' pickers as they were or with only dt1 changed.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
         Catch ex As Exception
 
