@@ -269,10 +269,10 @@ Partial Public Class J_LandefenCard1906
 
     Private Sub zvk(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금월.Click
         Try
-            ' The month is taken from config.x가상시계, not the system clock: the first six characters
-            ' of its yyyyMM text plus "01" give the start, and util.ENDDAY gives the last day of
+            ' The month is taken from config.x가상시계, not the system clock: the first eight characters
+            ' of its yyyy-MM-dd text plus "01" give the start, and util.ENDDAY gives the last day of
             ' that month.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계, False, 0)))
         Catch exp As Exception
         End Try
