@@ -51,7 +51,7 @@ Public Class MAEIB
         cb품목정렬.DataSource = MainUt.NTXITEM(-1, "", "")
         cb품목정렬.MaxDropDownItems = 20
         Me.dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) & "-01-01")
-        Me.dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계, False, 0), 6) & "01")
+        Me.dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계, False, 0), 8) & "01")
         Me.dt2.MinDate = dt1.MinDate
         Me.dt2.Value = CTOD(ENDDAY(DTOC(config.x가상시계, False, 0)))
         Me.dt1.Format = DateTimePickerFormat.Custom
