@@ -165,10 +165,10 @@ Partial Public Class frmDM
         Fp거래S.DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
         ' dt1 cannot go earlier than January 1 of svSTARTYEAR. The default range runs from day 01
-        ' of x가상시계's month (the first 6 characters of its DTOC text plus "01") to the end date
+        ' of x가상시계's month (the first 8 characters of its DTOC text plus "01") to the end date
         ' ENDDAY returns.
-        dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) & ".01.01")
-        dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계), 6) & "01")
+        dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) & "-01-01")
+        dt1.Value = CTOD(drLEFT(DTOC(config.x가상시계), 8) & "01")
         dt2.MinDate = dt1.MinDate
         dt2.Value = CTOD(ENDDAY(DTOC(config.x가상시계)))
         dt1.Format = System.Windows.Forms.DateTimePickerFormat.Custom : dt1.CustomFormat = "yyyy.MM.dd"
