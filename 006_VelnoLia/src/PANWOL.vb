@@ -66,8 +66,8 @@ Public Class PANWOL
         End If
 
         cb거래처정렬.MaxDropDownItems = 20
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "0101")
-        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & "01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
+        dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yyyy-MM"
         '
