@@ -118,8 +118,8 @@ Public Class PAYROLL
         gb사원출력범위.Text = config.SaName("SA8") & "출력 옵션"
         ' dt1 cannot go earlier than January of the configured start year, and it starts on the
         ' first day of the month of config.x가상시계.
-        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "01")
-        dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계), 6) & "01")
+        dt1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "-01-01")
+        dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계), 8) & "01")
         mcfg0 = util.cfgRead(mcfg, mcfg기본, "")
         ' An empty stored value falls back to the default string, so the SUBS reads below always
         ' get a value.
