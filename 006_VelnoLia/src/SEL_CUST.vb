@@ -33,8 +33,8 @@ Public Class SEL_CUST
 
         dtVAT1.Format = DateTimePickerFormat.Custom
         dtVAT1.CustomFormat = "yyyy/MM/dd"
-        dtVAT1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "/01/01")
-        dtVAT1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 6) & "01")
+        dtVAT1.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & "-01-01")
+        dtVAT1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계, False, 0), 8) & "01")
         dtVAT2.Format = DateTimePickerFormat.Custom
         dtVAT2.CustomFormat = "yyyy/MM/dd"
         dtVAT2.MinDate = dtVAT1.MinDate
