@@ -115,9 +115,9 @@ Public Class SMSman
         If m_is거래처통계용 = True Then
             ' Selects the grouped view while m_폼로딩끝 is still False, so no reload fires here.
             cb양식.SelectedIndex = 1
-            ' Takes the first six characters of the server date text and appends "01". When that
+            ' Takes the first eight characters of the server date text and appends "01". When that
             ' text starts with year and month, the result is the first day of the current month.
-            dt1.Value = CTOD(util.drLEFT(DTOC(x서버시계, False, 0), 6) & "01")
+            dt1.Value = CTOD(util.drLEFT(DTOC(x서버시계, False, 0), 8) & "01")
             ck완료로그.Checked = True
         End If
         '///지원USER
