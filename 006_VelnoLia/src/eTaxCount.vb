@@ -41,8 +41,8 @@ Public Class eTaxCount
 
     Private Sub eTaxCount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        dt1.MinDate = CTOD("20090101")
-        dt2.MinDate = CTOD("19900101")
+        dt1.MinDate = CTOD("2009-01-01")
+        dt2.MinDate = CTOD("1990-01-01")
 
 
         ' Both pickers are capped at the server clock, so a range can never end later than the
@@ -50,10 +50,10 @@ Public Class eTaxCount
         dt1.MaxDate = x서버시계
         dt2.MaxDate = x서버시계
 
-        ' The first six characters of the date text plus 01 give the first day of the current
-        ' month, in the same eight-digit form CTOD is given above, so the range defaults to month
+        ' The first eight characters of the date text plus 01 give the first day of the current
+        ' month, in the same yyyy-MM-dd form CTOD is given above, so the range defaults to month
         ' start through today.
-        dt1.Value = CTOD(drLEFT(DTOC(x서버시계, False, 0), 6) & "01")
+        dt1.Value = CTOD(drLEFT(DTOC(x서버시계, False, 0), 8) & "01")
         dt2.Value = x서버시계
 
         Me.cb양식.DataSource = {"사업자등록번호별", "엑셀리스트"}
