@@ -15,7 +15,7 @@ Public Class askDates
     Private Sub askDates_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If p최소날짜 = "" Then
-            dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "01" & "01")
+            dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01" & "-01")
         Else
             dt1.MinDate = CTOD(p최소날짜)
         End If
@@ -40,7 +40,7 @@ Public Class askDates
 
         Else
 
-            Dim sDate As String = drLEFT(DTOC(x가상시계, False, 0), 6) & "01"
+            Dim sDate As String = drLEFT(DTOC(x가상시계, False, 0), 8) & "01"
 
             ' The dates are compared as strings, and the reset is skipped when that month start
             ' lies before dt1.MinDate, because a picker value below its minimum throws.
