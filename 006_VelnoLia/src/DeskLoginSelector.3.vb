@@ -298,8 +298,8 @@ Partial Public Class DeskLoginSelector
     ''' of any kind redraws.
     ''' </summary>
     Private Sub bt오늘_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt오늘.Click
-        dt0.Value = Today
         fyu = True
+        dt0.Value = Today
     End Sub
 
     ''' <summary>
