@@ -336,7 +336,7 @@ Public Class DeskQnaIntel
                         sqlAnswer &= lstPart.Cells(i, 1).Text + "%" & VB6_DEL
                     End If
                 Next
-                sqlAnswer = SUBS(sqlAnswer, 1, sqlAnswer.Length - 4)
+                sqlAnswer = SUBS(sqlAnswer, 1, sqlAnswer.Length - VB6_DEL.Length - 1)
                 If sqlAnswer.Length > 0 Then
                     sql = "select * from item_board where wdate>= '" & VB6_DATE & "'" & " and answer like ? order by wdate desc"
                     Adpt = New OleDb.OleDbDataAdapter(sql, Conn)
@@ -351,7 +351,7 @@ Public Class DeskQnaIntel
                         sqlQuestion &= lstPart.Cells(i, 1).Text + "%" & VB6_DEL
                     End If
                 Next
-                sqlQuestion = SUBS(sqlQuestion, 1, sqlQuestion.Length - 4)
+                sqlQuestion = SUBS(sqlQuestion, 1, sqlQuestion.Length - VB6_DEL.Length - 1)
                 If sqlQuestion.Length > 0 Then
                     ' Same rows as the answer search but matched on the question column.
                     sql = "select * from item_board where wdate>= '" & VB6_DATE & "'" & " and (question like ?) order by wdate desc"
