@@ -21,8 +21,8 @@ Public Class DeskQnaIntel
     ''' </summary>
     Public p질문내용 As String = ""
     ''' <summary>
-    ''' Stays -1 unless 확인 is pressed while lstItem has rows; it then holds the active lstItem row
-    ''' index.
+    ''' Stays -1 unless 확인 is pressed while lstItem has rows; it then holds the dt검색결과 row index
+    ''' behind the active lstItem row.
     ''' </summary>
     Public pSel As Integer = -1
     ''' <summary>
@@ -407,7 +407,7 @@ Public Class DeskQnaIntel
     ''' </summary>
     Private Sub bt확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt확인.Click
         If Me.lstItem.RowCount > 0 Then
-            pSel = Me.lstItem.ActiveRowIndex
+            pSel = CInt(Me.lstItem.Rows(Me.lstItem.ActiveRowIndex).Tag)
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
         Me.Close()
