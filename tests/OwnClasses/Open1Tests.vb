@@ -70,6 +70,34 @@ Public Class Open1Tests
     End Sub
 
     ''' <summary>
+    ''' DeskFAQ keeps its OR-search tick under its layout key too, and the next opening ticks it again while Load runs,
+    ''' before any post is loaded (here none can be: the posts come from the host): the window opens without an
+    ''' exception and shows the tick. Ticking it before any post is loaded throws nothing either.
+    ''' </summary>
+    <Fact>
+    Public Sub FAQ창이_OR검색을_저장하고_다시_열어도_오류없이_열린다()
+        ProgramStart.LogIn()
+        Try
+            OpenFAQ(Sub(f)
+                        Try
+                            f.ckOR.Checked = True
+                        Catch ex As Exception
+                            ProgramStart.Thrown.Add(ex.GetType().Name & ": " & ex.Message)
+                        End Try
+                    End Sub)
+            Dim ored As Boolean
+            OpenFAQ(Sub(f)
+                        ored = f.ckOR.Checked
+                        f.ckOR.Checked = False
+                    End Sub)
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.True(ored)
+        Finally
+            ProgramStart.LogOut()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The tax-invoice top-up dialog, built as Desk특수업종.bt전자충전_Click builds it for a service customer (that
     ''' screen's Load closes it past KEYLIMIT before its grid is set up, so the button can't be reached), has its own
     ''' table: with the multiplier at 2, the 300 button tops up 600, and the total is the existing amount plus 600 (util.TRA
