@@ -256,4 +256,56 @@ Public Class OwnClassesTests
         Assert.Equal("8801234567893", barcode)
     End Sub
 
+    ''' <summary>
+    ''' The electronic bill of the paper orders (Desk용지주문관리.Do전자계산서발행) for a slip whose totals are not built
+    ''' yet: it builds them from the item rows and stores one VAT매출 row, every value in its own column.
+    ''' </summary>
+    <Fact>
+    Public Sub 용지주문_전자계산서는_합계를_만들어_제자리에_저장한다()
+        Dim connStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), "VAT_" & Guid.NewGuid.ToString("N") & ".mdb")
+        Dim cat As New ADOX.Catalog
+        cat.Create(connStr)
+        Dim cols As String = "VAT COUNTER PRIMARY KEY, 상태 TEXT(10), VAT거래처코드 TEXT(255), 작성일자 TEXT(10), 전표번호 INTEGER, 고객코드 INTEGER, 영수청구 TEXT(5)" &
+            ", 공급가액 CURRENCY, 세액 CURRENCY, 과세 TEXT(5), 상호 TEXT(70), 성명 TEXT(20), 업태 TEXT(40), 품목 TEXT(40), 주소 TEXT(150), 전자메일 TEXT(40)" &
+            ", 종전코드 INTEGER, 비고 TEXT(255), 적요 TEXT(255), 공란수 TEXT(255), 사업자 TEXT(255), 주민등록 TEXT(255), 합계 TEXT(255), 현금 TEXT(255)" &
+            ", 수표 TEXT(255), 어음 TEXT(255), 외상미수 TEXT(255), 발행사업자번호 TEXT(13), 월 TEXT(255)"
+        For r = 1 To 4
+            cols &= ", 품목" & r & " TEXT(50), 규격" & r & " TEXT(30), 수량" & r & " CURRENCY, 단가" & r & " CURRENCY, 공급가액" & r & " CURRENCY, 세액" & r & " CURRENCY, 비고" & r & " TEXT(4)"
+        Next
+        cols &= ", 발행상태 TEXT(255), 폐업신고일자 TEXT(255), 등록 INTEGER, 발행여부 TEXT(255), 백마진 TEXT(255)"
+        ProgramStart.Run(connStr, "CREATE TABLE VAT매출 (" & cols & ")")
+
+        Dim NP = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Using f As New Desk용지주문관리
+            Dim t = GetType(Desk용지주문관리)
+            t.GetField("ibd", NP).SetValue(f, New COrderMsn With {.V고객코드 = 7, .입금일자 = "240305", .입금일자4자리DOT = "2024.03.05", .dNo = 12})
+            t.GetField("ibe", NP).SetValue(f, New List(Of String) From {"A4용지"})
+            t.GetField("ibg", NP).SetValue(f, New List(Of Integer) From {3})
+            t.GetField("ibh", NP).SetValue(f, New List(Of Integer) From {1000})
+            t.GetField("c거래처정보", NP).SetValue(f, New Collection)
+            f.write거래처정보("77", CStr(t.GetField("enKTB1001", NP).GetValue(f)))
+            ' The program's own OleDb connection (each project compiles the OleDb stand-in into itself).
+            Dim m = t.GetMethod("Do전자계산서발행", NP)
+            Using cn = CType(Activator.CreateInstance(m.GetParameters()(0).ParameterType, connStr), IDbConnection)
+                cn.Open()
+                Assert.True(CBool(m.Invoke(f, New Object() {cn, cn})), CStr(t.GetField("ibm", NP).GetValue(f)))
+            End Using
+        End Using
+        Using cn As New System.Data.OleDb.OleDbConnection(connStr)
+            cn.Open()
+            Dim cmd = cn.CreateCommand
+            cmd.CommandText = "SELECT VAT거래처코드, 고객코드, 영수청구, 공급가액, 세액, 품목1, 공급가액1 FROM VAT매출"
+            Using rd = cmd.ExecuteReader()
+                Assert.True(rd.Read())
+                Assert.Equal("77", CStr(rd("VAT거래처코드")))
+                Assert.Equal(7, CInt(rd("고객코드")))
+                Assert.Equal("1", CStr(rd("영수청구")))
+                Assert.Equal(3000D, CDec(rd("공급가액")))
+                Assert.Equal(300D, CDec(rd("세액")))
+                Assert.Equal("A4용지(품명대표임)", CStr(rd("품목1")))
+                Assert.Equal(3000D, CDec(rd("공급가액1")))
+            End Using
+        End Using
+    End Sub
+
 End Class
