@@ -262,8 +262,8 @@ Partial Public Class Desk용지주문관리
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yyyy년 M월 d일 (dddd)"
 
-        ' The box starts checked exactly when it is visible.
-        ck자동갱신.Checked = ck자동갱신.Visible  '세팅된값
+        ' Auto refresh starts checked.
+        ck자동갱신.Checked = True  '세팅된값
         cb자주사용.DataSource = cb.QNA단답형DB(True, 116)
 
         ' F필드폭 must run after the column definitions above, because it sets a width for every
