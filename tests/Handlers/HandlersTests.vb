@@ -262,42 +262,24 @@ Public Class HandlersTests
     End Sub
 
     ''' <summary>
-    ''' DeskCallTraffic's this-year button sets the range to the whole year of the program's clock, and the
-    ''' previous-year button then to the whole year before it.
+    ''' The this-year button of DeskCallTraffic, SAWON and the paper delivery approval screen (Desk용지택배승인) sets the
+    ''' range to the whole year of the program's clock, and the previous-year button then to the whole year before it.
     ''' </summary>
     <Fact>
-    Public Sub DeskCallTraffic_금년과_전년은_그해_전체를_고른다()
-        Dim f As New DeskCallTraffic
+    Public Sub 금년과_전년은_그해_전체를_고른다()
+        Dim y As Integer = config.x가상시계.Year
+        Dim a As New DeskCallTraffic, b As New SAWON, c As New Desk용지택배승인
         Try
-            Dim y As Integer = config.x가상시계.Year
-            Raise(f.bt금년, "OnClick", EventArgs.Empty)
-            Assert.Equal(New Date(y, 1, 1), f.dt1.Value.Date)
-            Assert.Equal(New Date(y, 12, 31), f.dt2.Value.Date)
-            Raise(f.bt전년, "OnClick", EventArgs.Empty)
-            Assert.Equal(New Date(y - 1, 1, 1), f.dt1.Value.Date)
-            Assert.Equal(New Date(y - 1, 12, 31), f.dt2.Value.Date)
+            For Each s In {(a.bt금년, a.bt전년, a.dt1, a.dt2), (b.bt금년, b.bt전년, b.dt1, b.dt2), (c.bt금년, c.bt전년, c.dt1, c.dt2)}
+                Raise(s.Item1, "OnClick", EventArgs.Empty)
+                Assert.Equal(New Date(y, 1, 1), s.Item3.Value.Date)
+                Assert.Equal(New Date(y, 12, 31), s.Item4.Value.Date)
+                Raise(s.Item2, "OnClick", EventArgs.Empty)
+                Assert.Equal(New Date(y - 1, 1, 1), s.Item3.Value.Date)
+                Assert.Equal(New Date(y - 1, 12, 31), s.Item4.Value.Date)
+            Next
         Finally
-            f.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' SAWON's this-year button sets the range to the whole year of the program's clock, and the previous-year
-    ''' button then to the whole year before it.
-    ''' </summary>
-    <Fact>
-    Public Sub SAWON_금년과_전년은_그해_전체를_고른다()
-        Dim f As New SAWON
-        Try
-            Dim y As Integer = config.x가상시계.Year
-            Raise(f.bt금년, "OnClick", EventArgs.Empty)
-            Assert.Equal(New Date(y, 1, 1), f.dt1.Value.Date)
-            Assert.Equal(New Date(y, 12, 31), f.dt2.Value.Date)
-            Raise(f.bt전년, "OnClick", EventArgs.Empty)
-            Assert.Equal(New Date(y - 1, 1, 1), f.dt1.Value.Date)
-            Assert.Equal(New Date(y - 1, 12, 31), f.dt2.Value.Date)
-        Finally
-            f.Dispose()
+            a.Dispose() : b.Dispose() : c.Dispose()
         End Try
     End Sub
 

@@ -163,19 +163,6 @@ Public Class Open1Tests
     End Sub
 
     ''' <summary>
-    ''' The paper delivery approval screen (Desk용지택배승인): its this-year button sets the period to the whole year of the
-    ''' program's clock, 1 January to 31 December (DTOC gives yyyy-MM-dd, whose first four characters are the year).
-    ''' </summary>
-    <Fact>
-    Public Sub 용지택배승인의_금년단추가_올해_1월1일부터_12월31일까지로_맞춘다()
-        Using f As New Desk용지택배승인
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.bt금년, New Object() {EventArgs.Empty})
-            Assert.Equal(New Date(config.x가상시계.Year, 1, 1), f.dt1.Value.Date)
-            Assert.Equal(New Date(config.x가상시계.Year, 12, 31), f.dt2.Value.Date)
-        End Using
-    End Sub
-
-    ''' <summary>
     ''' DeskUpdater, opened as the desk's menu opens it, shows the check period's label in its label column and leaves
     ''' the value cell beside it, the one its timer reads as the period, for the user's number.
     ''' </summary>
