@@ -38,27 +38,9 @@ Public Class EX_InsertPicturesinExcel
             Exit Sub
         End Try
 
-        Dim xls As New Excel.Application
-        Dim book As Excel.Workbook = Nothing
-        Dim sheet As Excel.Worksheet = Nothing
-        Try
-            book = xls.Workbooks.Open(p엑셀원본파일)
-            sheet = book.Worksheets(1)
-
-            ' The picture is not linked but saved with the sheet, placed at the top-left at 100x30
-            ' points, so the 1000x200 image is scaled down.
-            sheet.Shapes.AddPicture(new파일, Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, 0, 0, 100, 30)
-            sheet.SaveAs(old파일)
-            book.Close()
-        Catch
-            If book IsNot Nothing Then book.Close(False)
-            Throw
-        Finally
-            xls.Quit()
-
-            ' Releases the COM references after Quit so the Excel process can exit.
-            oph(xls) : oph(book) : oph(sheet)
-        End Try
+        ' The picture is placed at the top-left at 100x30 points, so the 1000x200 image is scaled
+        ' down.
+        F그림넣어저장(p엑셀원본파일, new파일, 0, 0, 100, 30, old파일)
 
         Try
             ' The source is deleted first because File.Copy without overwrite throws when the
@@ -84,22 +66,7 @@ Public Class EX_InsertPicturesinExcel
             Exit Sub
         End Try
 
-        Dim xls As New Excel.Application
-        Dim book As Excel.Workbook = Nothing
-        Dim sheet As Excel.Worksheet = Nothing
-        Try
-            book = xls.Workbooks.Open(c파일)
-            sheet = book.Worksheets(1)
-            sheet.Shapes.AddPicture("D:\A0.jpg", Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, 50, 50, 300, 45)
-            sheet.SaveAs(파일)
-            book.Close()
-        Catch
-            If book IsNot Nothing Then book.Close(False)
-            Throw
-        Finally
-            xls.Quit()
-            oph(xls) : oph(book) : oph(sheet)
-        End Try
+        F그림넣어저장(c파일, "D:\A0.jpg", 50, 50, 300, 45, 파일)
 
         Try
             IO.File.Delete(c파일)
@@ -107,6 +74,33 @@ Public Class EX_InsertPicturesinExcel
         Catch ex As Exception
             MsgBox("지울수 없습니다.")
             Exit Sub
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the workbook, puts the picture on its first sheet, not linked but saved with the
+    ''' sheet, and saves the workbook under p저장파일. Excel is quit and its objects released also
+    ''' when a step throws; the error then goes to the caller.
+    ''' </summary>
+    Private Sub F그림넣어저장(ByVal p엑셀파일 As String, ByVal p그림파일 As String, ByVal pLeft As Single, ByVal pTop As Single,
+                            ByVal pWidth As Single, ByVal pHeight As Single, ByVal p저장파일 As String)
+        Dim xls As New Excel.Application
+        Dim book As Excel.Workbook = Nothing
+        Dim sheet As Excel.Worksheet = Nothing
+        Try
+            book = xls.Workbooks.Open(p엑셀파일)
+            sheet = book.Worksheets(1)
+            sheet.Shapes.AddPicture(p그림파일, Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, pLeft, pTop, pWidth, pHeight)
+            sheet.SaveAs(p저장파일)
+            book.Close()
+        Catch
+            If book IsNot Nothing Then book.Close(False)
+            Throw
+        Finally
+            xls.Quit()
+
+            ' Releases the COM references after Quit so the Excel process can exit.
+            oph(xls) : oph(book) : oph(sheet)
         End Try
     End Sub
 
