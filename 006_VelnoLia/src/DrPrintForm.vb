@@ -344,12 +344,7 @@ Public Class DrPrintForm
     '
     '  Line 출력
     '
-    Sub LINE(ByVal nY1 As Integer, ByVal nX1 As Integer, ByVal nY2 As Integer, ByVal nX2 As Integer, ByVal oPen As System.Drawing.Pen)
-        '-------------------------------------------------------------------------------
-        oPrn.DrawLine(oPen, nX1, nY1, nX2, nY2)
-    End Sub
-
-    Private Sub LINE(ByVal nY1 As Double, ByVal nX1 As Double, ByVal nY2 As Double, ByVal nX2 As Double, ByVal oPen As System.Drawing.Pen)
+    Sub LINE(ByVal nY1 As Double, ByVal nX1 As Double, ByVal nY2 As Double, ByVal nX2 As Double, ByVal oPen As System.Drawing.Pen)
         '-------------------------------------------------------------------------------
         oPrn.DrawLine(oPen, CSng(nX1), CSng(nY1), CSng(nX2), CSng(nY2))
     End Sub
