@@ -217,7 +217,6 @@ Partial Public Class DeskTop
             gus = ""
             lb선택거래처.Text = "거래처선택"
         End If
-        HostConn.Close()
         F에러리포트(Format(Now, "yyyy-MM-dd HH:mm:ss.FFF") & "-END", "초기화", False)
         Finally
             HostConn.Close()

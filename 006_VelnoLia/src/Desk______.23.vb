@@ -213,21 +213,11 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
             LogCon.Open()
 
             ' The tax invoice is issued first. If it fails, 전자계산서 is not attempted. Every path,
-            ' whether success or failure, ends with 손익금액 update flag True, 출력정지 and closing both
-            ' connections.
-            If Not 전자세금계산서(mCon, LogCon) Then
+            ' whether success or failure, ends with 손익금액 update flag True, 출력정지 and, in the
+            ' Finally, closing both connections.
+            If Not 전자세금계산서(mCon, LogCon) OrElse Not Do전자계산서발행(mCon, LogCon) Then
                 COrderMsn손익금액변경(mCon, True)
                 Call 출력정지(mCon)
-                mCon.Close() : LogCon.Close()
-                Me.Cursor = Cursors.Arrow
-                에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
-                Exit Sub
-            End If
-            If Not Do전자계산서발행(mCon, LogCon) Then
-                COrderMsn손익금액변경(mCon, True)
-                Call 출력정지(mCon)
-                mCon.Close() : LogCon.Close()
-                Me.Cursor = Cursors.Arrow
                 에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
                 Exit Sub
             End If
@@ -261,8 +251,6 @@ Partial Public Class Desk용지주문관리 : Inherits System.Windows.Forms.Form
             If Not 상품권출력(mCon) Then
                 COrderMsn손익금액변경(mCon, False)
                 Call 출력정지(mCon)
-                mCon.Close()
-                Me.Cursor = Cursors.Arrow
                 에러 = "발생" : lb안내.Text = stxMSG1 & vbCrLf & stxMSG2 & vbCrLf & stxMSG3
                 Exit Sub
             End If

@@ -324,11 +324,8 @@ Partial Public Class Desk서비스메신저
             End If
         End If
 
-        ' cmd's updates above share conn, so closing must come after them and after F등급표시.
-        conn.Close()
-
-        Me.Cursor = Cursors.Arrow
         Finally
+            ' cmd's updates above share conn, so closing must come after them and after F등급표시.
             conn.Close()
             Me.Cursor = Cursors.Arrow
         End Try
