@@ -272,10 +272,11 @@ Public Class DeskDemoDown
             Me.FpS.Cells(i, Me.fo.pos("종목", True, True)).Text = util.NullToStr(dr("종목"))
             Me.FpS.Cells(i, Me.fo.pos("전화번호", True, True)).Text = f전화번호
 
-            If util.drAT("시", util.NullToStr(dr("주소칸")), False) > 0 Then i인식Run = i인식Run + 1
-            If util.drAT("구", util.NullToStr(dr("주소칸")), False) > 0 Then i전체2 = i전체2 + 1
-            If util.drAT("동", util.NullToStr(dr("주소칸")), False) > 0 Then i전체3 = i전체3 + 1
-            If util.drAT("시", util.NullToStr(dr("주소칸")), False) > 0 And util.drAT("구", util.NullToStr(dr("주소칸")), False) > 0 And util.drAT("동", util.NullToStr(dr("주소칸")), False) > 0 Then i전체 = i전체 + 1
+            Dim f주소칸 As String = util.NullToStr(dr("주소칸"))
+            If util.drAT("시", f주소칸, False) > 0 Then i인식Run = i인식Run + 1
+            If util.drAT("구", f주소칸, False) > 0 Then i전체2 = i전체2 + 1
+            If util.drAT("동", f주소칸, False) > 0 Then i전체3 = i전체3 + 1
+            If util.drAT("시", f주소칸, False) > 0 And util.drAT("구", f주소칸, False) > 0 And util.drAT("동", f주소칸, False) > 0 Then i전체 = i전체 + 1
 
             Me.FpS.Cells(i, Me.fo.pos("인식", True, True)).Text = dr("인식")  '인식방법
 
