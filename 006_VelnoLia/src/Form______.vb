@@ -135,7 +135,7 @@ Partial Public Class Desk전자충전관리
                 ioq = .Item("at")
                 ioz = .Item("qm")
                 iow = .Item("am")
-                ipa = .Item("ai")
+                ipa = util.NullToStr(.Item("ai"))
                 iox = .Item("at")
                 ipf = util.NullToStr(.Item("cflw4"))
 
@@ -232,10 +232,10 @@ Partial Public Class Desk전자충전관리
         End If
 
         ' The date comes from util.DTOC4 and the time from the first five characters of the
-        ' "hh:mm:ss" format. "hh" is the 12-hour clock, so a server time of 14:05:33 gives
-        ' "02:05".
-        iop = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "hh:mm:ss"), 5)
-        ioq = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "hh:mm:ss"), 5)
+        ' "HH:mm:ss" format. "HH" is the 24-hour clock, so a server time of 14:05:33 gives
+        ' "14:05".
+        iop = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
+        ioq = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
         ior = fpS.Cells(IntSelection, ipz.pos("qid", True, True)).Text
         iov = fpS.Cells(IntSelection, ipz.pos("qm", True, True)).Text
 
@@ -297,9 +297,11 @@ Partial Public Class Desk전자충전관리
         Try
             dAdapter.Fill(dTable)
         Catch exc As System.Data.OleDb.OleDbException
+            conn.Close()
             util.F에러리포트("조회 대상 SQL: " + iCmd + vbCrLf + exc.Message, , False)
             Exit Sub
         Catch exc As Exception
+            conn.Close()
             util.F에러리포트("조회 대상 SQL: " + iCmd + vbCrLf + exc.Message, , False)
             Exit Sub
         End Try
@@ -314,17 +316,19 @@ Partial Public Class Desk전자충전관리
                 ' another staff member is named in am. "답변완료" asks with a warning title. Any other
                 ' value continues without a prompt.
                 If .Item("at") = "미답변" Then
-                    If MsgBox("답변을 수정하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+                    If MsgBox("답변을 수정하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then conn.Close() : Exit Sub
 
                 ElseIf .Item("at") = "답변자" Then
                     If ipa <> .Item("am") Then
                         If MsgBox(.Item("qm") + "씨에서 진행 중입니다. 수정하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                            conn.Close()
                             Exit Sub
                         End If
                     End If
 
                 ElseIf .Item("at") = "답변완료" Then
                     If MsgBox("답변완료/리뷰 한건입니다. 수정하시겠습니까?", MsgBoxStyle.YesNo, "반복해서 수정하지 마세요.") = MsgBoxResult.No Then
+                        conn.Close()
                         Exit Sub
                     End If
 
@@ -332,10 +336,10 @@ Partial Public Class Desk전자충전관리
                 tb답변자.Text = ipa
 
                 Dim eComm As System.Data.OleDb.OleDbCommand = conn.CreateCommand()
-                ' The claim writes the current staff name into at. The grid row is then marked
+                ' The claim writes the in-progress marker into at. The grid row is then marked
                 ' "답변자" in blue, so others see the request is being handled.
                 eComm.CommandText = "update " + ipl + " set at=? where qidx=" + CStr(iom)
-                eComm.Parameters.AddWithValue("?", ipa)
+                eComm.Parameters.AddWithValue("?", "답변자")
                 eComm.ExecuteNonQuery()
 
                 fpS.Cells(IntSelection, ipz.pos("condition", True, True)).Text = "답변자"
