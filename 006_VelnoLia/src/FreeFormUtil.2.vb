@@ -322,7 +322,7 @@ Partial Module FreeFormUtil
         FreeFormItem(45, 4) = GUMPIC("头顶头顶头顶")
         FreeFormItem(45, 5) = ""
 
-        FreeFormItem(46, 1) = FPANVAT매출판매() + "미지급금 계좌별 합계"
+        FreeFormItem(46, 1) = FPANVAT매입구매() + "미지급금 계좌별 합계"
         FreeFormItem(46, 2) = ""
         FreeFormItem(46, 3) = 13
         FreeFormItem(46, 4) = GUMPIC("头顶头顶头顶")
