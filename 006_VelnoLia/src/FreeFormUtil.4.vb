@@ -287,7 +287,7 @@ Partial Module FreeFormUtil
             vboard(33, 2) = ProtectedStrings.Store.GetText(1195304)
             vboard(33, 3) = 50
             vboard(33, 4) = ""
-            vboard(2, 5) = ""
+            vboard(33, 5) = ""
             'F/WORK
             If config.cfgFWORK = 31 Then
                 vboard(34, 1) = ProtectedStrings.Store.GetText(1195322)
