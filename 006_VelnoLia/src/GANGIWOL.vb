@@ -194,8 +194,7 @@ Public Class GANGIWOL
         Dim SQL As String
         Dim lngRESULT As Integer
 
-        PBar1.Maximum = 8
-        PBar1.Value = 0
+        tSetBar(8, 0)
         pPercent = 0
         '============================================================================
         TABLE0 = F해독(0, 13, 15256) & MYEAR
@@ -260,6 +259,7 @@ Public Class GANGIWOL
             '===============================================
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             CONTR(False)
+            conn.Close()
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 16101) & TABLE0)
             Return False
             '===============================================
@@ -278,6 +278,7 @@ Public Class GANGIWOL
             '===============================================
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             CONTR(False)
+            conn.Close()
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 16227) & TABLE0)
             Return False
             '===============================================
@@ -292,6 +293,7 @@ Public Class GANGIWOL
             '===============================================
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             CONTR(False)
+            conn.Close()
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 16317) & TABLE2)
             Return False
             '===============================================
@@ -308,6 +310,7 @@ Public Class GANGIWOL
             '===============================================
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             CONTR(False)
+            conn.Close()
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 16399) & TABLE2)
             Return False
             '===============================================
@@ -321,6 +324,7 @@ Public Class GANGIWOL
             '===============================================
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             CONTR(False)
+            conn.Close()
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 16488) & TABLE1)
             Return False
             '===============================================
@@ -351,18 +355,20 @@ Public Class GANGIWOL
             '===============================================
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             CONTR(False)
+            conn.Close()
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 16729) & TABLE1)
             Return False
             '===============================================
         End Try
         '============================================================================
-        CitemAdd(conn)
         '-------------------------------------------------------------------------
         Try
+            CitemAdd(conn)
         Catch ex As Exception
             '===============================================
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             CONTR(False)
+            conn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, F해독(7, 5, 18332) & MYEAR)
             Return False
             '===============================================
@@ -379,6 +385,7 @@ Public Class GANGIWOL
                 '===============================================
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 CONTR(False)
+                conn.Close()
                 MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 17150) & TABLE3)
                 Return False
                 '===============================================
@@ -396,6 +403,7 @@ Public Class GANGIWOL
                 '===============================================
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 CONTR(False)
+                conn.Close()
                 MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 17250) & TABLE3)
                 Return False
                 '===============================================
@@ -426,6 +434,7 @@ Public Class GANGIWOL
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 CONTR(False)
                 ' The error title includes the batch start i, which shows where the copy stopped.
+                conn.Close()
                 MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(20, 1, 17930) & TABLE4 & F해독(1, 3, 17934) & i)
                 Return False
                 '===============================================
@@ -459,6 +468,7 @@ Public Class GANGIWOL
                 F에러리포트(vErr.Message & NL & oCmd.CommandText, F해독(13, 2, 17960), False)
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 CONTR(False)
+                conn.Close()
                 MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(6, 8, 17970))
                 Return False
             End Try
@@ -483,6 +493,7 @@ Public Class GANGIWOL
                 F에러리포트(vErr.Message & NL & oCmd.CommandText, F해독(13, 2, 17990), False)
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 CONTR(False)
+                conn.Close()
                 MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(6, 8, 18000))
                 Return False
             End Try
@@ -541,7 +552,7 @@ Public Class GANGIWOL
             da.Fill(table)
         Catch vErr As Exception
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(13, 7, 18419))
-            Exit Sub
+            Throw
         End Try
         For i = 0 To table.Rows.Count - 1
 
@@ -577,7 +588,7 @@ Public Class GANGIWOL
 
         Catch vErr As Exception
             MsgBox(vErr.Message, MsgBoxStyle.Critical, F해독(0, 9, 18570))
-            Exit Sub
+            Throw
         End Try
 
     End Sub
@@ -640,8 +651,20 @@ Public Class GANGIWOL
     ''' Selecting the newly added item keeps the list scrolled to the latest message.
     ''' </summary>
     Private Sub tExecuteMessage(ByVal paramSTR As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf tExecuteMessage), paramSTR)
+            Return
+        End If
         Me.ListBox2.Items.Add(paramSTR)
         Me.ListBox2.SelectedIndex = Me.ListBox2.Items.Count - 1
+    End Sub
+    Private Sub tSetBar(ByVal nMax As Integer, ByVal nValue As Integer)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Integer, Integer)(AddressOf tSetBar), nMax, nValue)
+            Return
+        End If
+        PBar1.Maximum = nMax
+        PBar1.Value = nValue
     End Sub
     ''' <summary>
     ''' Worker-thread entry point: an optional daily close over last year, the table rollover,
@@ -773,6 +796,7 @@ Public Class GANGIWOL
         MYEAR = cYY(CInt(newYear.Value))
         OLDYEAR = cYY(CInt(newYear.Value - 1))
         conn = New System.Data.OleDb.OleDbConnection(ConnStr)
+        Try
         conn.Open()
         oCmd = conn.CreateCommand()
         F작업로그기록(conn, F해독(2, 4, 19200) & cYY(CInt(newYear.Value)), F해독(11, 3, 19206), False, "", 0, F해독(10, 4, 19212))
@@ -824,7 +848,7 @@ Public Class GANGIWOL
         oUnib = New CSUNIB(conn, sDate1, sDate2)
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
         ' The bar is rescaled here to the item count, so each item advances it by one.
-        PBar1.Maximum = dt품목.Rows.Count
+        tSetBar(dt품목.Rows.Count, 0)
         pPercent = 0
         For i = 0 To dt품목.Rows.Count - 1
             tMessage = F해독(1, 14, 19344) & (i + 1) & F해독(1, 15, 19350) & dt품목.Rows.Count & F해독(2, 0, 19356) & nCount & F해독(2, 1, 19362)
@@ -864,7 +888,7 @@ Public Class GANGIWOL
                     oUnib.dt기말전표.DefaultView.RowFilter = F해독(7, 1, 19398) & nCODE & F해독(7, 2, 19404) & sDate2 & F해독(7, 3, 19410)
                     dv = oUnib.dt기말전표.DefaultView
                     For l = 0 To dv.Count - 1
-                        If ASCAN(New Integer() {2, 4, 10, 15, 16, 20, 23, 27}, dv(l)(F해독(7, 4, 19416)) > -1) And dv(l)(F해독(7, 5, 19422)) > 0 Then
+                        If ASCAN(New Integer() {2, 4, 10, 15, 16, 20, 23, 27}, dv(l)(F해독(7, 4, 19416))) > -1 And dv(l)(F해독(7, 5, 19422)) > 0 Then
                             dPrice = CDec(dv(l)(F해독(7, 6, 19428)))
                             Exit For
                         End If
@@ -886,6 +910,13 @@ Public Class GANGIWOL
             End If
         Next
         conn.Close()
+        Catch vErr As Exception
+            conn.Close()
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            CONTR(False)
+            MsgBox(vErr.Message, MsgBoxStyle.Critical)
+            Return False
+        End Try
         tExecuteMessage(F해독(9, 4, 19488))
         Return True
     End Function
