@@ -99,6 +99,7 @@ Public Class GANGIWOLold
             Call MISUCHECK("BOOK", OLDYEAR & "년도에 대한 미수금체크가 수행되었습니다.", Nothing)
             Call MakeYearTable(conn, MYEAR, True, False)
 
+            Try
             OleDbCom = conn.CreateCommand
             ' Each step below exits on its own failure without undoing earlier steps, since no
             ' transaction wraps them.
@@ -255,7 +256,9 @@ Public Class GANGIWOLold
             ' Logs the job and runs F전체테이블 while the connection is still open. Closing comes last.
             Call F작업로그기록(conn, YEAR4(MYEAR) & "년분 이월작업", "BOOK", False, "", 0, "정상이월")
             Call F전체테이블(conn)
+            Finally
             conn.Close()
+            End Try
             Me.Cursor = Cursors.Arrow
 
             Dim MyDialogResult As DialogResult = DialogResult.No
