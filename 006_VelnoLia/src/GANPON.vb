@@ -187,7 +187,7 @@ Public Class GANPON
             frm출력.SubTitle = New String() {YEAR4(m년월1) & " ~ " & YEAR4(m년월2)}
         End If
         '
-        commandstr = " 제고년월 >= ? " & " and "
+        commandstr = " 제고년월 >= ? "
         commandstr = "select * from 재고거래 where " & commandstr
         cn = New System.Data.OleDb.OleDbConnection(ConnStr)
         cn.Open()
@@ -212,6 +212,7 @@ Public Class GANPON
         '------------------------------------------------
         StrCODE = ""
         frm출력.fpS.RowCount = 0
+        Try
         Do Until dr.Read = False
             strDATE = dr("적용일자")
             If frm출력.fpS.RowCount = 0 Then
@@ -366,8 +367,10 @@ Public Class GANPON
         Loop
         ' The reader and connection are closed before the closing rows, which are built only from
         ' tot and con.
-        dr.Close()
-        cn.Close()
+        Finally
+            dr.Close()
+            cn.Close()
+        End Try
 
         ' The last month never meets a key change inside the loop, so its subtotal is written here
         ' from the tot values still held.
