@@ -594,6 +594,7 @@ Public Class GEIWOL_EDIT
         End If
         Cursor.Current = Cursors.WaitCursor
 
+        bt확인_LostFocus(sender, e)
         seYRS = cYY(CInt(numUp.Value))
 
         Dim conWON As New OleDbConnection(ConnStr)
