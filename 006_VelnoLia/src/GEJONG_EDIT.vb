@@ -349,13 +349,14 @@ Public Class GEJONG_EDIT
             Dim c마스타Conn As New OleDb.OleDbConnection(ConnStr)
 
             c마스타Conn.Open()
+            Try
 
             ' One query per year. With svSTARTYEAR 2019 and a clock year of 2021, up to three
             ' queries run on TB_마스타, and cYY(year) supplies the column prefix.
             For accno2 = svSTARTYEAR To x가상시계.Year
                 strSrch = "SELECT * FROM TB_마스타   WHERE " & cYY(accno2) & "년도계정번호 <> " & BI계정변환(clmn, True) & _
-                          " AND (년도대체계정번호 =" & clmn & _
-                          " OR 년도계정번호 =" & clmn & ")"
+                          " AND (" & cYY(accno2) & "년도대체계정번호 =" & clmn & _
+                          " OR " & cYY(accno2) & "년도계정번호 =" & clmn & ")"
                 '계정명 으로 해당 년도에 중복되는게 있는가 확인
                 Dim cmdd As New OleDb.OleDbDataAdapter(strSrch, c마스타Conn)
                 mTable계정마스타 = New DataTable
@@ -367,7 +368,9 @@ Public Class GEJONG_EDIT
                     Exit For
                 End If
             Next
+            Finally
             c마스타Conn.Close()
+            End Try
         End If
     End Sub
 
