@@ -216,6 +216,11 @@ Partial Public Class GURDAY
             ' After aborting the running report, the inputs are unlocked and the caption goes back
             ' to exit.
             th.Abort()  '실행중지
+            For i As Integer = config.al독립폼.Count - 1 To 0 Step -1
+                Dim 항목 As Object() = TryCast(config.al독립폼(i), Object())
+                If 항목 IsNot Nothing AndAlso 항목(0) Is uhu Then config.al독립폼.RemoveAt(i)
+            Next
+            If uhu IsNot Nothing Then uhu.Dispose()
             Call 버튼상태(False)
         End If
     End Sub
