@@ -120,7 +120,7 @@ Partial Public Class GURDAY
         ' Each Fill appends to the same dtData, so rows from every month pile up in one table.
         ' OleDb binds the ? markers by position, so INIT must be added before END.
         For svMNY = sv년월시작 To sv년월끝
-            stDate = "Select TRANNAME,PUCODE,PUCUST,PUNAME,PUGUBUN,PUGYOUNG,ORDQTY2,CUSTCODE,IPGODATE,saupjang,ITEMCODE from ZTBORDERQTY_DR2 where   ( year(IPGODATE ) * 100 + month(IPGODATE )  =  " & util.cYY(svMNY) & ")" & " And  (IPGODATE >= ?)  And ( IPGODATE  <= ?)" & EXconj
+            stDate = "Select TRANNAME,PUCODE,PUCUST,PUNAME,PUGUBUN,PUGYOUNG,ORDQTY2,CUSTCODE,IPGODATE,saupjang,ITEMCODE,SERNO,ITEMO_KIND,ITEMCOST,ITEMO_BSPRICE,DANGA,원가금액 from ZTBORDERQTY_DR2 where   ( year(IPGODATE ) * 100 + month(IPGODATE )  =  " & util.cYY(svMNY) & ")" & " And  (IPGODATE >= ?)  And ( IPGODATE  <= ?)" & EXconj
             Dim da As OleDbDataAdapter = New OleDbDataAdapter(stDate, conToSqlSvr)
             da.SelectCommand.Parameters.AddWithValue("@INIT", If(Me.sv주문INIT, ""))
             da.SelectCommand.Parameters.AddWithValue("@END", If(Me.sv주문END, ""))
@@ -161,6 +161,7 @@ Partial Public Class GURDAY
             End If
         Next
         If vRowArr.Count = 0 Then
+            conToSqlSvr.Close()
             MsgBox("해당자료가 없습니다")
             Exit Sub
         End If
@@ -184,6 +185,7 @@ Partial Public Class GURDAY
         Dim svSerno, svPuname, svSaup, svKind, 차종, pucust, svGubun As Integer
         Dim puCode As String
         Dim varValue, svBsPrice, svDanga, sv원가금액, Q원가, 마진 As Decimal
+        Try
         For S = 0 To dtData.Rows.Count - 1
             SvMode += 1
             Dim r As DataRow
@@ -204,9 +206,9 @@ Partial Public Class GURDAY
             sv원가금액 = r.Item("원가금액")
             svGubun = r.Item("PUGUBUN")
 
-            ' p is the first sheet row whose key quantity equals this row's ORDQTY2. Rows that
+            ' p is the sheet row whose key matches this row's PUCUST and ORDQTY2. Rows that
             ' made no key return -1 and add nothing.
-            p = vfilterpara.IndexOf(vSeq1)
+            p = vRowArr.IndexOf(util.ASPACE(util.NullToStr(r.Item("PUCUST")), 20) & util.drSTR(vSeq1, 7))
             If p <> -1 Then
 
                 ' svbaksun is True only when saupjang is 22 or 23 and mCust equals this row's
@@ -256,6 +258,9 @@ Partial Public Class GURDAY
                 r = Nothing
             End If
         Next
+        Finally
+            conToSqlSvr.Close()
+        End Try
 
         ' This pass rewrites each summed cell's Text through TRG. 수량차이 shows the sum of the 출고수량,
         ' 취소수량 and 수정수량 values.
