@@ -123,18 +123,18 @@ Partial Public Class GURDAY
         If ck개별거래처.Checked = False And bpart거래처 = False Then
             Dim mWORK거래처, mSQLtxt거래처 As String
             If WORK = "담당자" Then
-                mWORK거래처 = "undefindcust"
+                mWORK거래처 = "undefinecust"
             Else
                 mWORK거래처 = "brcd"
             End If
             Dim ary거래처() As String = MainUt.NTXSEL(WORK, cb거래처정렬.SelectedIndex + 1, tb거래처시작범위.Text, tb거래처끝범위.Text)
             mBUN = ary거래처(0)
             mCUSTRANGE = MainUt.P정렬범위("", tb거래처시작범위.Text, tb거래처끝범위.Text, False, False)
-            mSQLtxt거래처 = "SELECT code,name,buscode,repname,corn,ownername,tel,hpone,fax,trash FROM brcd WHERE status='   ' and " & mWORK거래처 & " LIKE '*' ORDER BY " & mBUN
+            mSQLtxt거래처 = "SELECT code,name,buscode,repname,corn,ownername,tel,hpone,fax,trash FROM brcd WHERE status='   ' and " & mWORK거래처 & " LIKE '%' ORDER BY " & mBUN
             Dim da거래처 As New OleDb.OleDbDataAdapter(mSQLtxt거래처, cnn)
             dt거래처 = New DataTable
             da거래처.Fill(dt거래처)
-            dt거래처.DefaultView.Sort = "name"
+            dt거래처.DefaultView.Sort = "code"
         End If
 
         Dim mITEMRANGE As String
