@@ -77,7 +77,7 @@ Partial Public Class GURMAN
 
                 ' NullToStr guards the nullable columns of the "[gcode] gname kwan" label. The
                 ' detail label joins tname and tname1 with " / ".
-                Me.s제품코드 = "[" & util.NullToStr(dr("gcode")) & "] " & util.NullToStr(dr("gname")) & " " & util.NullToStr(dr("kwan")) & util.StrIF(util.NullToStr(dr("sname")) = "", " / " & util.NullToStr(dr("sname")), "")
+                Me.s제품코드 = "[" & util.NullToStr(dr("gcode")) & "] " & util.NullToStr(dr("gname")) & " " & util.NullToStr(dr("kwan")) & util.StrIF(util.NullToStr(dr("sname")) <> "", " / " & util.NullToStr(dr("sname")), "")
                 s상세제품코드 = util.TRIM(dr("tname")) & " / " & util.NullToStr(dr("tname1"))
 
             Case 2, 3
@@ -170,15 +170,16 @@ Partial Public Class GURMAN
             nRemainOld = 1
             sSaveTable = cfgWinTblList(1)
         Else
-            ' Example: with two years found, cfgWinVar is {0, a, b}. nTotCntOld then takes index 0
+            ' Example: with two years found, cfgWinVar is {0, a, b}. nTotCntOld then takes a
             ' and nTotCntNew takes b.
-            nTotCntOld = cfgWinVar(0)
+            nTotCntOld = cfgWinVar(Math.Min(1, cfgWinVar.GetUpperBound(0)))
             nTotCntNew = cfgWinVar(cfgWinVar.GetUpperBound(0))
 
 
-            ' This loop walks every year index in the range, not only those found in
+            ' This loop walks the year indexes in the range, skipping those not found in
             ' config.x전체테이블.
             For i = arrINTBLstart To arrINTBLend
+                If util.StrASCAN(config.x전체테이블, "_" & util.cYY(i)) = -1 Then Continue For
 
                 cmd.CommandText = "SELECT * FROM shdt" & util.cYY(i) & " WHERE " & _
                 " upno=" & tno & _
