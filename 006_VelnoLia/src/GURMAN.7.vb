@@ -379,6 +379,7 @@ Partial Public Class GURMAN
                         Or ((upv = 12 Or upv = 28) And mCust <> upw) _
                         Or upv = 8 _
                         Or upv = 30 _
+                        Or (upv = 31 And mCust = upw) _
                         Or ((upv = 16 Or upv = 20) And config.svHAJO_JAN = 1 And mCust = upw) _
                         Or (upv = 23 And mCust <> upw) Then
                         ' In the condition above, types 16 and 20 count only when
