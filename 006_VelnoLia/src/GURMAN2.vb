@@ -14,6 +14,7 @@ Public Class GURMAN2
     Private Postime As Thread
     Private PstIDX As Integer '인덱스
     Private PrnMsg As Boolean
+    Private PstStop As Boolean
     Private spINI As Integer
 
     Private CODE종류 As String
@@ -143,6 +144,10 @@ Public Class GURMAN2
         PBar1.Value = PstIDX
         lbPer.Text = CStr(ROUND((PBar1.Value / PBar1.Maximum * 100), 1)) + "%"
     End Sub
+    Private Sub ProgressInit(ByVal pMax As Integer)
+        PBar1.Maximum = pMax
+        Me.Cursor = Cursors.Arrow   '// 자판이 다시 돌아온다..
+    End Sub
     Private Sub TIMEStop(ByVal pb As Boolean)
         Timer1.Enabled = pb
         bt인쇄.Enabled = Not pb
@@ -168,7 +173,8 @@ Public Class GURMAN2
         If bt종료.Text.Trim = "종   료" Then
             Me.Close()
         Else
-            Postime.Abort()
+            PstStop = True
+            Postime.Join()
             Call TIMEStop(False)
         End If
     End Sub
@@ -184,6 +190,7 @@ Public Class GURMAN2
 
 
         Call TIMEStop(True)
+        PstStop = False
         Postime = New Thread(AddressOf Postime_Run)
         Postime.Start() 'QueryData Run
 
@@ -281,6 +288,7 @@ Public Class GURMAN2
         End If
 
         con = New OleDbConnection(ConnStr)
+        Try
         con.Open()
         da = New OleDbDataAdapter(WHERESTR, con)
         dt거래처 = New DataTable
@@ -333,6 +341,13 @@ Public Class GURMAN2
         da = New OleDbDataAdapter(WHERESTR, con)
         dtProd = New DataTable
         da.Fill(dtProd)
+        Catch xcp As Exception
+            con.Close()
+            Me.Cursor = Cursors.Arrow
+            Call TIMEStop(False)
+            MsgBox(xcp.Message)
+            Exit Sub
+        End Try
         dvProd = New DataView(dtProd)
         dvProd.RowStateFilter = DataViewRowState.CurrentRows
         dvProd.Sort = "SAMW"
@@ -370,6 +385,7 @@ Public Class GURMAN2
 
         Next
         con.Close()
+        If PstStop Then Exit Sub
 
         dvPre = New DataView(searchTable)
         dvPre.RowStateFilter = DataViewRowState.CurrentRows
@@ -379,10 +395,8 @@ Public Class GURMAN2
 
         progMax = dv2.Count * searchTable.Rows.Count
 
-        PBar1.Maximum = progMax
         PstIDX = 0
-
-        Me.Cursor = Cursors.Arrow   '// 자판이 다시 돌아온다..
+        Me.BeginInvoke(New Action(Of Integer)(AddressOf ProgressInit), progMax)
 
         PrnFORM.fpS.RowCount = 0
 
@@ -402,6 +416,7 @@ Public Class GURMAN2
 
             For rowDTL = 0 To searchTable.Rows.Count - 1
                 PstIDX = PstIDX + 1
+                If PstStop Then Exit Sub
                 With searchTable.Rows(rowDTL)
                     m일자 = .Item("")
                     LCODE = .Item("LCODE")
@@ -526,10 +541,16 @@ Public Class GURMAN2
                 sp행 = PrnFORM.fpS.RowCount - 1
                 PrnFORM.fpS.Cells(sp행, PrnFORM.pos("SumSAMW", True)).Text = SANGWHO & " : " & SAMW
                 spROWx = dvProd.Find(arrSAMW(pi))
-                spDATE = dvProd(spROWx)("Value1")
-                spPOSTR = dvProd(spROWx)("Value2")
-                spNAMES1 = dvProd(spROWx)("SS1")
-                spNAMES2 = dvProd(spROWx)("SS2")
+                spDATE = ""
+                spPOSTR = ""
+                spNAMES1 = ""
+                spNAMES2 = ""
+                If spROWx > -1 Then
+                    spDATE = dvProd(spROWx)("Value1")
+                    spPOSTR = dvProd(spROWx)("Value2")
+                    spNAMES1 = dvProd(spROWx)("SS1")
+                    spNAMES2 = dvProd(spROWx)("SS2")
+                End If
                 PrnFORM.fpS.Cells(sp행, PrnFORM.pos("SumSAMW1", True)).Text = SANGWHO
                 PrnFORM.fpS.Cells(sp행, PrnFORM.pos("SumMIDX1", True)).Text = spDATE
                 PrnFORM.fpS.Cells(sp행, PrnFORM.pos("SumMIDX2", True)).Text = spPOSTR
