@@ -245,9 +245,7 @@ Exit1:
 
 
         ' When svFS_BALJU is at least 1 and InWorkKind is in this list (ASCAN returning an index
-        ' above -1), the pair becomes (table1, FMEMO) instead of (FMEMO, TMEMO). Because table1
-        ' matches mCust, a customer of 57 yields "57" as the first element, which F거래표광고문구 then
-        ' treats as a non-blank remark.
+        ' above -1), the pair is (FMEMO, TMEMO), or empty strings when no row matches.
         If (svFS_BALJU >= 1) And (ASCAN(New Integer() {1, 2, 3, 4, 13, _
                                                       16, 17, 18, 20, 21, _
                                                       22, 23}, InWorkKind) > -1) Then
@@ -255,8 +253,8 @@ Exit1:
             '입고 매입계산서에서 발주내역을 대표비고로 출력하기 위해서.
 
             If mydt.Rows.Count > 0 Then
-                FMEMO = NullToStr(mydt.Rows(0)("table1"))
-                TMEMO = NullToStr(mydt.Rows(0)("FMEMO"))
+                FMEMO = NullToStr(mydt.Rows(0)("FMEMO"))
+                TMEMO = NullToStr(mydt.Rows(0)("TMEMO"))
             Else
                 FMEMO = ""
                 TMEMO = ""
