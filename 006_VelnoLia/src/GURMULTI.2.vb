@@ -83,7 +83,7 @@ Partial Public Class GURMULTI
             Next
 
             cfgChange = cfgChange & STRZERO(cb정렬.SelectedIndex, 2)
-            cfgChange = cfgChange & DTOC4(dt1.Value) & DTOC4(dt1.Value)
+            cfgChange = cfgChange & DTOC4(dt1.Value) & DTOC4(dt2.Value)
 
             ' Writes to the configuration only when something differs from what was loaded.
             If cfgHand <> cfgChange Then cfg(cfgCurr, cfgChange)
