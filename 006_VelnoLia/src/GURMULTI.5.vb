@@ -83,8 +83,8 @@ Partial Public Class GURMULTI : Inherits System.Windows.Forms.Form
         ' whole range.
         For nDate = vkd To vke
             query = "AND A.ARI_NO LIKE '" & cYY(nDate) & "%'"
-            query = "SELECT A.ARI_NO,A.ARI_ILA,A.DRG_CODE,A.DRG_GICO,A.SUB_SEQ,A.DRG_INAM,A.SIZ_NAME,A.DRG_USPR,A.DRG_INQT,A.DRG_UPAY,A.DRG_UNTX FROM " & query
-            query = query & " " & 테이블 _
+            query = "SELECT A.ARI_NO,A.ARI_ILA,A.DRG_CODE,A.DRG_GICO,A.SUB_SEQ,A.DRG_INAM,A.SIZ_NAME,A.DRG_USPR,A.DRG_INQT,A.DRG_UPAY,A.DRG_UNTX FROM " & 테이블 & " " & query
+            query = query _
                     & " AND A.ARI_ILA>=" & vbQuote & vkb & vbQuote _
                     & " AND A.ARI_ILA<=" & vbQuote & vkc & vbQuote
             ' Both filters apply only when both boxes are ticked and both codes are positive;
@@ -104,7 +104,7 @@ Partial Public Class GURMULTI : Inherits System.Windows.Forms.Form
             Try
                 dao.Fill(rst)
             Catch ex As Exception
-                Cursor = Cursors.Arrow : MsgBox(ex.Message) : Exit Sub
+                con.Close() : Cursor = Cursors.Arrow : MsgBox(ex.Message) : Exit Sub
             End Try
         Next
 
@@ -220,7 +220,7 @@ Partial Public Class GURMULTI : Inherits System.Windows.Forms.Form
                 공급가 = ROUND(총액 / 1.1, 0) : 부가세 = 총액 - 공급가
                 If (Int(공급가 / 10)) < 부가세 Then 공급가 = 공급가 + 1 : 부가세 = 부가세 - 1
                 FpS.Cells(nDR, vll.pos("DRG_UPAY", True, True)).Value = 공급가
-                FpS.Cells(nDR, vll.pos("DRG_TAM", True, True)).Value = 부가세
+                FpS.Cells(nDR, vll.pos("DRG_UNTX", True, True)).Value = 부가세
             Next
         End If
 
