@@ -320,8 +320,8 @@ Partial Public Class GURMULTI
                     End If
                     n합계수량 = util.drVAL(FpsDB.Cells(nDBROW, vlm.pos("공급금액란", True, True)).Text, True) + vkw(nTGIRO)
                     n합계금액 = util.drVAL(FpsDB.Cells(nDBROW, vlm.pos("공급비고란", True, True)).Text, True) + vkz(nTGIRO)
-                    FpsDB.Cells(nDBROW, vlm.pos("수량란", True, True)).Text = util.TRA(nQTYSUM, config.xxPICEA, "", -1, -1)
-                    FpsDB.Cells(nDBROW, vlm.pos("판매금액란", True, True)).Text = util.TRG(nTSELTOT, config.xxPICGUM, "")
+                    FpsDB.Cells(nDBROW, vlm.pos("공급금액란", True, True)).Text = util.TRA(n합계수량, config.xxPICEA, "", -1, -1)
+                    FpsDB.Cells(nDBROW, vlm.pos("공급비고란", True, True)).Text = util.TRG(n합계금액, config.xxPICGUM, "")
 skp:
 
                     ' Only the first layout choice also fills FpS전표. Row nTGIRO there mirrors item
@@ -330,7 +330,7 @@ skp:
                         FpS전표.Cells(nTGIRO, vln.pos("품목란", True, True)).Text = ItemUT.ItemReadFast(conn, "품목명", vle(nTGIRO), False, False)
                         FpS전표.Cells(nTGIRO, vln.pos("포맷품명", True, True)).Text = ItemUT.ItemReadFast(conn, "포맷품명", vle(nTGIRO), False, False)
                         FpS전표.Cells(nTGIRO, vln.pos("수량", True, True)).Text = util.TRA(vkw(nTGIRO), config.xxPICEA, "", -1, -1)
-                        FpS전표.Cells(nTGIRO, vln.pos("단가", True, True)).Text = util.TRA(vky(nTGIRO), config.xxPICEA, "", -1, -1)
+                        FpS전표.Cells(nTGIRO, vln.pos("단가", True, True)).Text = util.TRA(vky(nTGIRO), config.xxPICPR, "", -1, -1)
                         FpS전표.Cells(nTGIRO, vln.pos("거래금액", True, True)).Text = util.TRG(vkz(nTGIRO), config.xxPICGUM, "")
                         FpS전표.Cells(nTGIRO, vln.pos("거래잔액", True, True)).Text = util.TRG(vla(nTGIRO), config.xxPICGUM, "")
                         FpS전표.Cells(nTGIRO, vln.pos("적요란", True, True)).Text = vks(nTGIRO)
@@ -409,7 +409,7 @@ skp:
                     If (n0거래구분 = 28 Or n0거래구분 = 31) And n0거래방식 > 0 Then
                         FpsDB.Cells(nDBROW, vlm.pos("담당란", True, True)).Text = DBUtil.GuraeReadFast(conn, "업체명", n0거래방식, False, False)
                     ElseIf nTTMP > 0 Then
-                        FpsDB.Cells(nDBROW, vlm.pos("수량란", True, True)).Text = DBUtil.GuraeReadFast(conn, "업체명", nTTMP, False, False)
+                        FpsDB.Cells(nDBROW, vlm.pos("담당란", True, True)).Text = DBUtil.GuraeReadFast(conn, "업체명", nTTMP, False, False)
                     End If
 
                     nSUBPRI = util.cfg숫자("1768658", "1768678", "")
