@@ -146,13 +146,13 @@ Partial Public Class GURMULTI
 		'거래처
 		If nF > 0 Then
 			FpsDB.Cells(nD行, vlm.pos("거래처", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("주소", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("전화", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("FAX", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("호칭", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("담당자명", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("사업자번호", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("업태", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
+			FpsDB.Cells(nD行, vlm.pos("주소", True, True)).Text = GuraeReadFast(ParamConn, "주소", nF, False, False)
+			FpsDB.Cells(nD行, vlm.pos("전화", True, True)).Text = GuraeReadFast(ParamConn, "전화", nF, False, False)
+			FpsDB.Cells(nD行, vlm.pos("FAX", True, True)).Text = GuraeReadFast(ParamConn, "FAX", nF, False, False)
+			FpsDB.Cells(nD行, vlm.pos("호칭", True, True)).Text = GuraeReadFast(ParamConn, "호칭", nF, False, False)
+			FpsDB.Cells(nD行, vlm.pos("담당자명", True, True)).Text = GuraeReadFast(ParamConn, "담당자명", nF, False, False)
+			FpsDB.Cells(nD行, vlm.pos("사업자번호", True, True)).Text = GuraeReadFast(ParamConn, "사업자번호", nF, False, False)
+			FpsDB.Cells(nD行, vlm.pos("업태", True, True)).Text = GuraeReadFast(ParamConn, "업태", nF, False, False)
 			FpsDB.Cells(nD行, vlm.pos("시저", True, True)).Text = CStr(nF)
 		End If
 		
