@@ -24,7 +24,7 @@ Partial Public Class GURMULTI
 		Dim 은행사 As Integer = vld(ri)
 		Dim 비고 As String = vku(ri)
 		' When config value A8070 is 1, 영문품명 is blanked, so every column built from it prints
-		' empty. That includes 영문품명, 영문규격, the 적요분리 columns, Summary and 적요1.
+		' empty. That includes 영문품명, the 적요분리 columns, Summary and 적요1.
 		If util.cfg숫자("A8070", "숫자", "") = 1 Then
 			영문품명 = ""
 		End If
@@ -113,7 +113,7 @@ Partial Public Class GURMULTI
 				Case "영문품명"
 					sz = sz & "  " & util.prtASPACE(영문품명, sz0, " ")
 				Case "영문규격"
-					sz = sz & "  " & util.drRIGHT(영문품명, sz0)
+					sz = sz & "  " & util.drRIGHT(영문규격, sz0)
 				Case "금액"
 					sz = sz & "  " & util.prtRSPACE(util.TRA(행데이터.Item("N-CA"), config.xxPICPR, " ", -1, -1), sz0)
 				Case "단가x수량"
@@ -133,7 +133,7 @@ Partial Public Class GURMULTI
 				Case "수량x1000", "수량_수량단위"
 					Dim value As String = util.NullToStr(행데이터.Item("XC-CA")) '단위
 					Dim value2 As String = 영문품명
-					If vli(i, 0) = "수량" Then
+					If vli(i, 0) = "수량x1000" Then
 						sz = sz & " " & util.prtASPACE(MainUt.F자유규격(value, value2)(0), sz0, " ")
 					Else
 						sz = sz & " " & util.prtASPACE(MainUt.F자유규격(value, value2)(1), sz0, " ")
