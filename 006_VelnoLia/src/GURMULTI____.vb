@@ -290,6 +290,7 @@ Partial Public Class GURMULTI
                         If 기본팩스사업장ID <> util.drVAL(FpsDB.Cells(i, vlm.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765756), True, True)).Text, True) Then
                             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765764), MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765830))
                             is팩스 = False
+                            Me.Cursor = Cursors.Arrow
                             Exit Sub
                         End If
                     Next i
@@ -301,6 +302,7 @@ Partial Public Class GURMULTI
                         If 기본팩스.Trim.Length < 9 Then
                             util.SIGN(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765906), 2, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765934), True, False, True)
                             is팩스 = False
+                            Me.Cursor = Cursors.Arrow
                             Exit Sub
                         End If
                     End If
