@@ -151,8 +151,15 @@ Public Class GUR_GRP
         ' The combined query is read once into dt전표, which every month of the loop reuses through
         ' its DefaultView.
         sSQL = UNION_ALL_전표(mMonth1, mMonth2, sSQL, 1)
-        daTMP = New OleDb.OleDbDataAdapter(sSQL, conn)
-        dt전표 = New DataTable : daTMP.Fill(dt전표)
+        Try
+            daTMP = New OleDb.OleDbDataAdapter(sSQL, conn)
+            dt전표 = New DataTable : daTMP.Fill(dt전표)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            conn.Close()
+            P미리보기해제()
+            MsgBox(ex.Message) : Exit Sub
+        End Try
 
         '------------------------------------------------------------------------------------------------
         Dim i년 As Integer = CTOD(sDAY1).Year
@@ -173,6 +180,7 @@ Public Class GUR_GRP
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 conn.Close()
+                P미리보기해제()
                 MsgBox(ex.Message) : Exit Sub
             End Try
 
@@ -223,9 +231,9 @@ Public Class GUR_GRP
                 r = Nothing
             Next
 
-            ' The four accumulators go into row pi; the only guard is that the sheet already has
-            ' at least one row.
-            If frmPRINT거래처매입자료.fpS.RowCount > 0 Then
+            ' The four accumulators go into row pi, only when this month's summary record added
+            ' that row.
+            If dtTMP.Rows.Count > 0 Then
                 frmPRINT거래처매입자료.fpS.Cells(pi, frmPRINT거래처매입자료.pos(NM_SACUST, True)).Text = TRG(curMISU_BAKI, config.xxPICGUM)
                 frmPRINT거래처매입자료.fpS.Cells(pi, frmPRINT거래처매입자료.pos(SACUST_REF, True)).Text = TRG(curSA_BAKI, config.xxPICGUM)
                 frmPRINT거래처매입자료.fpS.Cells(pi, frmPRINT거래처매입자료.pos(ADDR_SACUST, True)).Text = TRG(curMISU, config.xxPICGUM)
@@ -242,6 +250,7 @@ Public Class GUR_GRP
         conn.Close()
         If frmPRINT거래처매입자료.fpS.RowCount = 0 Then
             Me.Cursor = Cursors.Arrow
+            P미리보기해제()
             MsgBox("대상건이 없습니다.") : Exit Sub
         End If
 
@@ -250,6 +259,13 @@ Public Class GUR_GRP
         ' The preview becomes an MDI child only when the 시험버전 setting equals 0.
         If cfg숫자(환경파일구분_일반, "시험버전", "") = 0 Then frmPRINT거래처매입자료.MdiParent = config.n메인폼
         frmPRINT거래처매입자료.Show()
+    End Sub
+
+    Private Sub P미리보기해제()
+        For k As Integer = config.al독립폼.Count - 1 To 0 Step -1
+            If config.al독립폼(k)(0) Is frmPRINT거래처매입자료 Then config.al독립폼.RemoveAt(k)
+        Next
+        frmPRINT거래처매입자료.Dispose()
     End Sub
 
     Private Sub rd거래처_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd거래처.CheckedChanged
@@ -276,8 +292,8 @@ Public Class GUR_GRP
     Private Sub bt거래처_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처.Click
         Me.Cursor = Cursors.WaitCursor
         gb기간.Focus()
-        ' Cleared before the lookup, so a cancelled lookup leaves mCust at 0.
-        mCust = 0
+        ' Cleared before the lookup, so a cancelled lookup leaves mCust at 0 and bt인쇄 disabled.
+        mCust = 0 : bt인쇄.Enabled = False
 
         Dim sReturn() As String
         If WORK = 매입 Then
@@ -287,7 +303,7 @@ Public Class GUR_GRP
         End If
         Get코드 = True
         ' A positive key means a partner was chosen; otherwise the fields keep their values and
-        ' bt인쇄 keeps its current enabled state.
+        ' bt인쇄 stays disabled.
         If sReturn(0) > 0 Then
             mCust = sReturn(0) : mCustName = sReturn(1)
             tb거래처.Text = sReturn(1)
