@@ -331,6 +331,7 @@ Public Class GUR_HIS
 
         Db = New System.Data.OleDb.OleDbConnection(config.ConnStr)
         Db.Open()
+        Try
         Dim i설정년수 As Integer
         ' Loads the customer list that the row loop checks against 거래선 and 작성자.
         If sws.is지점고정 = True Then
@@ -376,7 +377,6 @@ Public Class GUR_HIS
                 If MsgBox(i년 & "년도자료 액세스오류" & ex.Message & _
                         "계속진행합니다", MsgBoxStyle.YesNo, "오류보고") = MsgBoxResult.Yes Then
                 Else
-                    Db.Close()
                     Exit Sub
                 End If
             End Try
@@ -396,7 +396,6 @@ Public Class GUR_HIS
         ' The grouped view returns here, so this path neither adds LstPart rows nor sets isFirst.
         If ctm건별합산표시.Checked = True Then
             건별합산표시(arrMore)
-            Db.Close()
             Exit Sub
         End If
         For intN = 0 To arrMore.DefaultView.Count - 1
@@ -405,7 +404,7 @@ Public Class GUR_HIS
                 intM = .Item("순서")
                 intD = .Item("거래선")
                 i거래처코드 = .Item("작성자")
-                s = .Item("적요")
+                s = util.NullToStr(.Item("적요"))
                 b단가적용 = True
                 ' With a fixed branch, a row is kept only if its 거래선 or its 작성자 is in al거래처코드.
                 If sws.is지점고정 = True Then
@@ -524,7 +523,9 @@ Public Class GUR_HIS
                 End If
             End With
         Next '단가적용
-        Db.Close()
+        Finally
+            Db.Close()
+        End Try
         If LstItem.RowCount > 0 Then
             LstItem.AddSelection(0, 0, 1, 1)
             LstItem.SetActiveCell(0, 0)
@@ -894,7 +895,7 @@ Public Class GUR_HIS
                         Case 99
                             코드분류(1, i분류행) = config.xKIND.본조
                         Case 98
-                            If .Item("발생금액") > 0 Then
+                            If MainUt.PANVAT(.Item("입고금액"), .Item("출고금액")) > 0 Then
                                 코드분류(1, i분류행) = config.xKIND.협이
                             Else
                                 코드분류(1, i분류행) = config.xKIND.협조
@@ -902,11 +903,11 @@ Public Class GUR_HIS
                         Case Else
                             코드분류(1, i분류행) = .Item("코드")
                     End Select
-                    ' The representative code is stored in i입수부호 only when a group is created, and
-                    ' the next step compares each row's code with it.
+                    ' The representative code is stored in i입수부호 and 코드분류(1) when a group is created, and
+                    ' the next step compares each row's code with its own group's 코드분류(1).
                     i입수부호 = 코드분류(1, i분류행)
                     코드분류(2, i분류행) = intN
-                    코드분류(6, i분류행) = .Item("적요")
+                    코드분류(6, i분류행) = util.NullToStr(.Item("적요"))
                     코드분류(8, i분류행) = 0
                     코드분류(9, i분류행) = 0
                     코드분류(10, i분류행) = 0
@@ -914,8 +915,8 @@ Public Class GUR_HIS
                 End If
                 ' A matching code adds to the amount totals. Any other code appends ", name
                 ' amount" plus its 적요 to the summary text.
-                If .Item("코드") = i입수부호 Then
-                    코드분류(8, i분류행) += .Item("발생금액")
+                If .Item("코드") = 코드분류(1, i분류행) Then
+                    코드분류(8, i분류행) += MainUt.PANVAT(.Item("입고금액"), .Item("출고금액"))
                     코드분류(9, i분류행) += .Item("입고금액")
                 Else
                     코드분류(6, i분류행) = (util.TRIM(CStr(코드분류(6, i분류행))) & ", " & MainUt.KSTR2(CInt(.Item("코드")), 0) & " " & util.TRA(.Item("입고금액"), config.xxPICGUM, "", -1, -1).Trim()) + .Item("적요")
@@ -947,7 +948,7 @@ Public Class GUR_HIS
             If intD = 8 Or intD = 7 Then
                 s거래처명 = MainUt.BISTR(CInt(i거래처코드), 5, 0, "").Trim
             Else
-                s거래처명 = util.NullToStr(DataSet.DefaultView(i원본행).Item("거래처명")).Trim
+                s거래처명 = util.NullToStr(DBUtil.GuraeRead("거래처명", intD, False, False)).Trim
             End If
             ' A group of 3 rows shows the name followed by 외2건.
             If 코드분류(10, intN) > 1 Then
