@@ -41,7 +41,7 @@ Public Class GitaForm
         bt8개별처리사항.Visible = config.ChkPass("A032", 8)
         bt9전표입력환경.Visible = config.ChkPass("A033", 9)
         bt스마트폰환경.Visible = config.ChkPass("A033", 9)
-        bt10사용자관리및권한설정.Visible = config.ChkPass("A034", 101)
+        bt10사용자관리및권한설정.Visible = config.ChkPass("A034", 10)
         bt11네트워크승인.Visible = config.ChkPass("A035", 11)
         bt12지점자금관리거래처등록.Visible = config.ChkPass("A036", 12)
         bt13양식지여백주기.Visible = config.ChkPass("A051", 13)
@@ -148,6 +148,7 @@ Public Class GitaForm
                         config.x연도이월검사 = False
                         Call DBUtil.Make전체명령하달("Make_ExtCtrl", "지점관리이월 체크 1회수행")
                     End If
+                    Jr.Dispose()
                     Cursor = Cursors.Arrow
                     Exit Sub
 
@@ -221,6 +222,7 @@ Public Class GitaForm
                         config.x연도이월검사 = False
                         Call DBUtil.Make전체명령하달("Make_ExtCtrl", "지점관리이월 체크 1회수행")
                     End If
+                    Jr2.Dispose()
                 Case 13
                     Call F독립폼관리(New frmSPACE)
                 Case 14
@@ -243,6 +245,7 @@ Public Class GitaForm
         Dim MJ As GEJONG_EDIT
         MJ = New GEJONG_EDIT
         MJ.ShowDialog()
+        MJ.Dispose()
     End Sub
 
     Private Sub 계정전기이월수정(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm계정전기이월수정.Click
@@ -251,6 +254,7 @@ Public Class GitaForm
         cn = New GEIWOL_EDIT
         If cn.ShowDialog = DialogResult.OK Then
         End If
+        cn.Dispose()
     End Sub
 
     Private Sub 아직작업중입니다(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm매장선택.Click, ctm품목정의.Click, ctm기타공통처리.Click, ctm현황용거래처.Click
@@ -262,6 +266,7 @@ Public Class GitaForm
         P = New Vertical
         If P.ShowDialog = DialogResult.OK Then
         End If
+        P.Dispose()
     End Sub
 
     Private Sub 급여수당문서양식여부(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm급여수당항목.Click
@@ -270,12 +275,14 @@ Public Class GitaForm
         If D.ShowDialog = DialogResult.OK Then
             DBUtil.Make전체명령하달("Make_EMpay", "급여 수당 양식 피일놈도 만들어야됨")
         End If
+        D.Dispose()
     End Sub
 
     Private Sub 어음할인한도율(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm받을어음할인한도.Click
         Dim D As EmHalin
         D = New EmHalin
         D.ShowDialog()
+        D.Dispose()
     End Sub
 
     Private Sub 개별처리사항PDA(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmPDA관리.Click
@@ -427,6 +434,7 @@ Public Class GitaForm
         Dim ks As New DemoRSA_UpLoad()
 
         ks.ShowDialog()
+        ks.Dispose()
         Cursor = Cursors.Arrow
 
     End Sub
@@ -459,6 +467,7 @@ Public Class GitaForm
         SetInfo = New clsSetInfo
         GC = New POSconfig
         GC.ShowDialog()
+        GC.Dispose()
 
     End Sub
 
@@ -525,16 +534,19 @@ Public Class GitaForm
                         MsgBox("압축파일의 해제 중 오류가 발생하였습니다" + vbCrLf + CdUnZipNET1.ErrorCode.ToString, MsgBoxStyle.Critical, "오류내용")
                         Exit Sub
                     End If
-                    If System.IO.File.Exists(ZFilePath) = False Then
+                    If System.IO.Directory.GetFiles(config.XDIR, "LormeLia*.dll").Length = 0 Then
                         config.n메인폼.Cursor = Windows.Forms.Cursors.Arrow
                         MsgBox("압축 파일의 해제 중 오류가 발생하였습니다." + vbCrLf + "그대로 관리자에게 문의하세요.", MsgBoxStyle.Critical, "압축파일해제오류!")
                         Exit Sub
                     End If
 
                     ds = New OleDb.OleDbConnection(config.ConnStr)
-                    ds.Open()
-                    Call MainUt.F작업로그기록(ds, "프로그램수동업데이트-수동 업데이트실행 : " + config.VER_NO + "." + config.VER_NO_SUB, "")
-                    ds.Close()
+                    Try
+                        ds.Open()
+                        Call MainUt.F작업로그기록(ds, "프로그램수동업데이트-수동 업데이트실행 : " + config.VER_NO + "." + config.VER_NO_SUB, "")
+                    Finally
+                        ds.Close()
+                    End Try
 
                     If MainUt.F업데이터다운로드() = False Then
                         config.n메인폼.Cursor = Windows.Forms.Cursors.Arrow
