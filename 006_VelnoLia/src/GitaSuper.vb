@@ -614,7 +614,7 @@ Public Class GitaSuper
                 Dim dr As DataRow
                 wy = lstItem.Cells.Get(cntx, 3).Text
                 wx = lstItem.Cells.Get(cntx, 4).Text
-                aStr = util.drLEFT(aa(cntx, 2), 10)
+                aStr = CStr(aa(cntx, 2))
                 ' Only rows an edit handler marked are written; the rest are skipped.
                 If wx <> "" Then
 
@@ -862,6 +862,7 @@ Public Class GitaSuper
                 ' connection.
                 If n숫자 < 2000 OrElse n숫자 > config.x가상시계.Year Then
                     lstItem.Cells.Get(nRow, 2).Text = "해당년부터 조회"
+                    lstItem.Cells.Get(nRow, 3).Text = lstItem.Cells.Get(nRow, 2).Text
                 End If
                 config.svSTARTYEAR = util.drVAL(lstItem.Cells.Get(nRow, 2).Text, True)
                 conn = New OleDb.OleDbConnection(config.ConnStr)
@@ -877,8 +878,10 @@ Public Class GitaSuper
                 End If
                 If s문자.Length > 0 AndAlso Not File.Exists(s문자 & "Login.txt") Then
                     util.SIGN(s문자 & "Login.txt 파일이 존재하지 않습니다.", 2, "경로를 찾습니다.", True, False, True)
-                    lstItem.Cells.Get(nRow, 2).Text = ""
+                    s문자 = ""
                 End If
+                lstItem.Cells.Get(nRow, 2).Text = s문자
+                lstItem.Cells.Get(nRow, 3).Text = s문자
 
         End Select
         Call F컬러체크(nRow, lstItem.Cells(nRow, 2).Text)
@@ -1320,6 +1323,7 @@ Public Class GitaSuper
         ins일자 = util.DTOC(as연도365.dt1.Value, False, 0)
         If MsgBox("기초전표를 생성을 시작합니다.", MsgBoxStyle.YesNo, util.drLEFT(ins일자, 5)) <> MsgBoxResult.Yes Then Exit Sub
         ins = 연동삽입문구생성(util.SUBS(ins일자, 1, 2) & util.SUBS(ins일자, 4, 2), util.cfgRead("계정과목명", "", ""), util.cfgRead("거래처코드", "", ""))
+        If ins = "" Then Exit Sub
         conn = New OleDb.OleDbConnection(config.ConnStr)
         Try
             conn.Open()
@@ -1388,7 +1392,8 @@ Public Class GitaSuper
 + "%')"
             Return ins
         Catch ex As Exception
-            Return False
+            MsgBox(ex.Message, , "오류가 발생했습니다.")
+            Return ""
         End Try
 
     End Function
