@@ -95,31 +95,31 @@ Public Class GongJiCFG
     End Sub
 
     ''' <summary>
-    ''' Starts the code with the same version prefix that Form_Load put into lb버전, then appends one
-    ''' field per combo.
+    ''' Starts the code with the version prefix that Form_Load put into lb버전, padded to the 10
+    ''' characters F초기화 skips, then appends one field per combo.
     ''' </summary>
     Private Sub bt확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt확인.Click
         '-----------------------------------------------------------------------------------------------------------------------------
         '공지체크정보
-        p공지조건 = lb버전.Text
+        p공지조건 = ASPACE(lb버전.Text, 10)
 
         ' Each field is appended in the same order and with the same width that F초기화 reads back.
         ' If one width or position changes, both sides must change together.
-        p공지조건 = p공지조건 & ASPACE(SUBS(cbDB.Text, 2, 1), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cbDB.SelectedIndex), 1)
         ' Width 2 matches the two characters that F초기화 reads for the industry field.
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb특수업종.Text, 2, 2), 2)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb지점처리.Text, 2, 1), 1)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb제조처리.Text, 2, 1), 1)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb사원처리.Text, 2, 1), 1)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb지점고정.Text, 2, 1), 1)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb회계처리.Text, 2, 1), 1)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb구버전.Text, 2, 1), 1)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb발주관리.Text, 2, 1), 1)
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb사용제품.Text, 2, 1), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb특수업종.SelectedIndex), 2)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb지점처리.SelectedIndex), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb제조처리.SelectedIndex), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb사원처리.SelectedIndex), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb지점고정.SelectedIndex), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb회계처리.SelectedIndex), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb구버전.SelectedIndex), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb발주관리.SelectedIndex), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb사용제품.SelectedIndex), 1)
 
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb재고금액평가.Text, 2, 1), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb재고금액평가.SelectedIndex), 1)
         ' The last field; the caller sees the new p공지조건 only after the OK result below.
-        p공지조건 = p공지조건 & ASPACE(SUBS(cb간이이익산출.Text, 2, 1), 1)
+        p공지조건 = p공지조건 & ASPACE(CStr(cb간이이익산출.SelectedIndex), 1)
 
         '----------------------------------------------------------------------------------------------------------
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
