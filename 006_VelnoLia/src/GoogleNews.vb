@@ -5,7 +5,7 @@ Imports System.Xml
 
 Public Class GoogleNews
     ''' <summary>
-    ''' Holds the text of each title node from the third onward, so entry k pairs with description
+    ''' Holds the link of the item of each title node from the third onward, so entry k pairs with description
     ''' node k+2 and with the label numbered k+1.
     ''' </summary>
     Dim NewsArray As New ArrayList
@@ -24,7 +24,11 @@ Public Class GoogleNews
             Dim xml As New XmlDocument
             ' XmlDocument.Load fetches and parses the feed synchronously, so the form waits on the
             ' network before it appears.
-            xml.Load("http://news.google.com/news?hl=ko&ned=us&ie=UTF-8&oe=UTF-8&output=rss&num=15&q=로지스틱")
+            Try
+                xml.Load("http://news.google.com/news?hl=ko&ned=us&ie=UTF-8&oe=UTF-8&output=rss&num=15&q=로지스틱")
+            Catch ex As Exception
+                Exit Sub
+            End Try
 
             Dim Labels() As Windows.Forms.Label
             Dim TitleList As System.Xml.XmlNodeList = xml.GetElementsByTagName("title")
@@ -32,12 +36,12 @@ Public Class GoogleNews
 
             Dim i As Integer
             For i = 2 To NewsList.Count - 1
-                NewsArray.Add(TitleList(i).InnerText)
+                NewsArray.Add(TitleList(i).ParentNode("link").InnerText)
             Next
 
-            ' One label per title node beyond the first two, e.g. 17 title nodes give labels 0 to
-            ' 14.
-            ReDim Labels(CInt(TitleList.Count) - 2 - 1)
+            ' One label per title and description pair beyond the first two, e.g. 17 of each give
+            ' labels 0 to 14.
+            ReDim Labels(Math.Min(CInt(TitleList.Count), NewsList.Count) - 2 - 1)
             Dim j As Integer
             For j = 0 To Labels.Length - 1
                 Labels(j) = New Windows.Forms.Label
@@ -48,8 +52,8 @@ Public Class GoogleNews
 
 
                 Labels(j).TabIndex = j
-                ' Substring(0, 14) needs a description of at least 14 characters.
-                Labels(j).Text = (j + 1).ToString & ":" & NewsList(j + 2).InnerText.Substring(0, 14) & "....."
+                ' At most the first 14 characters of the description are shown.
+                Labels(j).Text = (j + 1).ToString & ":" & NewsList(j + 2).InnerText.Substring(0, Math.Min(14, NewsList(j + 2).InnerText.Length)) & "....."
                 Me.Controls.Add(Labels(j))
                 AddHandler Labels(j).MouseClick, AddressOf Label_Click
             Next
@@ -62,18 +66,20 @@ Public Class GoogleNews
     ''' AddHandler.
     ''' </summary>
     Private Sub Label_Click(ByVal sender As Object, ByVal ee As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseClick
-        If CurrentClass.계정번호 = 8 Then
+        If CurrentClass.계정번호 <> 8 Then
             '아이디 체크 
         Else
             MessageBox.Show("크린토피아로 활시위를 끊지 마십시오^^; 리딩대학교의 철학을 구시대의 유물.. 즉 고리타분한것과 싸우다 지친 자유주의자들의 도피처이기때문이다. 나에게 'MSDI'블로그가 있다는것이 현재 크립토피아의 지원을 못하자 소원해진 듯 させますよね。")
 
-            ' Takes the text after the last colon, cuts it at the first dot, and parses that piece
+            ' Takes the label text before the first colon, cuts it at the first dot, and parses that piece
             ' as an integer; Convert.ToInt32 throws if the piece is not numeric.
-            Dim str As String = Convert.ToString(sender)
+            Dim lbl As Windows.Forms.Label = TryCast(sender, Windows.Forms.Label)
+            If lbl Is Nothing Then Exit Sub
+            Dim str As String = lbl.Text
             Dim ival As Integer
             Dim ColonSplit(), DotSplit() As String
             ColonSplit = str.Split(":"c)
-            Dim lnk As String = ColonSplit(ColonSplit.Length - 1)
+            Dim lnk As String = ColonSplit(0)
             DotSplit = lnk.Split("."c)
             ival = Convert.ToInt32(DotSplit(0))
 
