@@ -445,6 +445,7 @@ Public Class GurHis2
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 MsgBox(ex.Message)
+                MyConn.Close()
                 Exit Sub
             End Try
             ' Stops once the cap is reached, so older years are not queried.
@@ -461,8 +462,9 @@ Public Class GurHis2
         TRA(CUSTJAN_DATE(MyConn, DTOC(x서버시계, False, 0), -1, pk거래처, 0, 0, False), xxPICGUM)
         MyConn.Close()
 
-        ' An empty result returns here, before the grid is cleared and before isREAD is set.
+        ' An empty result clears the grid and returns here, before isREAD is set.
         If dv.Count = 0 Then
+            lstItem.RowCount = 0
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -734,8 +736,7 @@ Public Class GurHis2
                         End If
                     Case Else : arrFPN(1, c행) = r주문.Item("주문구분")
                 End Select
-                ' curS keeps the code of the most recently created group, and every following row
-                ' is compared against it.
+                ' curS keeps the code of the most recently created group.
                 curS = arrFPN(1, c행)
                 arrFPN(2, c행) = G '첫번째
                 arrFPN(6, c행) = r주문.Item("계정과목")
@@ -744,10 +745,10 @@ Public Class GurHis2
                 arrFPN(10, c행) = 0
                 curmax = curmax + 1
             End If
-            ' A row whose 주문구분 equals curS adds to the sums in slots 8 and 9. Any other row is
-            ' appended to slot 6 as text. For example, a group started by a 99 row gets curS 15,
-            ' so that row's own 99 goes to the text.
-            If r주문.Item("주문구분") = curS Then
+            ' A row whose 주문구분 equals its group's code in slot 1 adds to the sums in slots 8 and 9.
+            ' Any other row is appended to slot 6 as text. For example, a group started by a 99 row
+            ' gets code 15, so that row's own 99 goes to the text.
+            If r주문.Item("주문구분") = arrFPN(1, c행) Then
                 arrFPN(8, c행) = arrFPN(8, c행) + r주문.Item("표준금액")
                 arrFPN(9, c행) = arrFPN(9, c행) + r주문.Item("배송금액")
             Else
@@ -867,12 +868,12 @@ Public Class GurHis2
 
         ' Optional re-sort, ascending by 내역, then 주소, then 일시, then 코드.
         If ck품명규격순.Checked Then
-            Dim arrSort(4) As FarPoint.Win.Spread.SortInfo
+            Dim arrSort(3) As FarPoint.Win.Spread.SortInfo
             arrSort(0) = New FarPoint.Win.Spread.SortInfo(ckey.pos("내역", True, True), True, System.Collections.Comparer.Default)
             arrSort(1) = New FarPoint.Win.Spread.SortInfo(ckey.pos("주소", True, True), True, System.Collections.Comparer.Default)
             arrSort(2) = New FarPoint.Win.Spread.SortInfo(ckey.pos("일시", True, True), True, System.Collections.Comparer.Default)
             arrSort(3) = New FarPoint.Win.Spread.SortInfo(ckey.pos("코드", True, True), True, System.Collections.Comparer.Default)
-            lstItem.SortRows(0, lstItem.RowCount - 1, arrSort)
+            lstItem.SortRows(0, lstItem.RowCount, arrSort)
         End If
 
     End Sub
