@@ -9,7 +9,7 @@ Partial Public Class GURMULTI
 
     ''' <summary>
     ''' Holds the 진료과코드 cell text from position 3 onward. The filter for print condition 2 matches
-    ''' it against GB_JIKJONG.
+    ''' it against GB_DEPT.
     ''' </summary>
     Private vjv As String
     Private vjw As Integer
@@ -56,7 +56,7 @@ Partial Public Class GURMULTI
             Case 2
                 ' Condition 2 narrows the items by the row's 사번 plus vjv and vjw. Condition 3
                 ' narrows them by 사번 and the 부서 value vjz.
-                vkp.RowFilter = "GB_SABUN=" & vjx & " and GB_JIKJONG='" & vjv & "' and GB_DEPT=" & vjw
+                vkp.RowFilter = "GB_SABUN=" & vjx & " and GB_JIKJONG=" & vjw & " and GB_DEPT='" & vjv & "'"
             Case 3
                 vkp.RowFilter = "GB_SABUN=" & vjx & " and GB_DEPT=" & vjz
         End Select
@@ -172,8 +172,8 @@ Partial Public Class GURMULTI
             ' and GB_GOKIN plus GB_ECODE is zero.
             If bFound AndAlso config.cfgPR_PART = 1 AndAlso sA1 > 0 AndAlso sA2 + sE_CODE = 0 Then
 
-                ' The item's GB_GBN value is used as the sabun key for the junso lookup.
-                nJunso = ItemUT.ItemReadFast(cnDB, "select junso from insacm where sabun=", sA1, True, False)
+                ' The item's GB_SABUN value is used as the sabun key for the junso lookup.
+                nJunso = ItemUT.ItemReadFast(cnDB, "select junso from insacm where sabun=", sGuSab, True, False)
 
                 If sGuBun = 98 Or sGuBun = 99 Then '전산작업 건
                     bFound = False
