@@ -23,6 +23,7 @@ Public Class GuraeBigo
         End If
         Dim conn As New OleDbConnection(config.ConnStr)
         conn.Open()
+        Try
         Dim sql As String = "SELECT * FROM CUSTOMER WHERE customer_code = " & p거래처코드
         Dim DB As New OleDbDataAdapter(sql, conn)
         Dim Builder As OleDbCommandBuilder = New OleDbCommandBuilder(DB)
@@ -31,6 +32,9 @@ Public Class GuraeBigo
         If dt.Rows.Count = 0 Then
             Me.Cursor = Cursors.Arrow
             MsgBox("기본사항에 핵심자료가 없습니다.", MsgBoxStyle.Critical)
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            Me.Close()
+            Return
         Else
             With dt.Rows(0)
                 ' Only the basic remarks pass through util.drLEFT with a 4000 limit; the extra
@@ -48,10 +52,12 @@ Public Class GuraeBigo
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
                 Me.Close()
-            Finally
-                conn.Close()
+                Return
             End Try
         End If
+        Finally
+            conn.Close()
+        End Try
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
