@@ -116,13 +116,13 @@ Partial Public Class GuraeGet
         ux.F항목변경값불러오기(msg)
 
         ' For each button, scans the layout rows and stops at the first one whose key matches and
-        ' whose changed value is non-empty. That value goes into the button's Name property, and
+        ' whose changed value is non-empty. That value goes into the button's Text property, and
         ' the text turns blue. Because And does not short-circuit, both conditions are always
         ' evaluated.
         For i2 As Integer = 0 To ar.Count - 1
             For j2 As Integer = 0 To ux.spFIELD.GetUpperBound(0)
                 If ux.spFIELD항목변경(j2) <> "" And ar(i2)(1) = ux.spFIELD(j2, 0) Then
-                    ar(i2)(0).Name = ux.spFIELD항목변경(j2)
+                    ar(i2)(0).Text = ux.spFIELD항목변경(j2)
                     ar(i2)(0).ForeColor = Color.Blue
                     Exit For
                 End If
