@@ -46,13 +46,20 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
         tea = New System.Data.OleDb.OleDbDataAdapter("select * from " & tec, cs)
         tdw = New System.Data.OleDb.OleDbCommandBuilder(tea)
         tdx = New System.Data.DataTable
-        tea.Fill(tdx)
+        Try
+            tea.Fill(tdx)
+        Catch
+            cs.Close()
+            Throw
+        End Try
 
-        ' When no row is found, the message is shown and the code still goes on to the end, where
-        ' the form closes with OK.
+        ' When no row is found, the message is shown, the connection is closed and the method
+        ' returns without setting DialogResult, so the form stays open.
         If tdx.Rows.Count = 0 Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             MsgBox("원장수정을 할 수 없습니다", MsgBoxStyle.Critical)
+            cs.Close()
+            Exit Sub
         Else
             Dim dr As System.Data.DataRow = tdx.Rows(0)
             ' Each text goes through util.drLEFT with its column's limit, for example 70 for the
@@ -122,10 +129,12 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
             dr("디엠반납5") = tdy.Rows(0)("DM2반납부수5")
             dr("디엠반납6") = tdy.Rows(0)("DM2반납부수6")
             dr("디엠반납7") = tdy.Rows(0)("DM2반납부수7")
-            ' This loop runs after the fields above, so its 예비 values replace what was written to
-            ' 비고1, 비고2, 비고3 and 비고5.
+            ' This loop runs after the fields above and skips 비고1, 비고2, 비고3 and 비고5, so the
+            ' values written to them from the form are kept.
             For i = 1 To 20
-                dr("비고" & i) = tdy.Rows(0)("예비" & i)
+                If i <> 1 AndAlso i <> 2 AndAlso i <> 3 AndAlso i <> 5 Then
+                    dr("비고" & i) = tdy.Rows(0)("예비" & i)
+                End If
             Next
 
             ' Only when teb is "개인" is 최초등록일 set to the server clock's date, in yyyy-MM-dd form.
@@ -164,9 +173,9 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
 
                     Select Case tdz.Columns(i).DataType.ToString.ToUpper
                         Case "SYSTEM.INT16".ToUpper, "SYSTEM.INT32".ToUpper, "SYSTEM.INT64".ToUpper
-                            Dim int_new As Int32 = Convert.ToInt32(util.NullToNum(dr2(i)))
+                            Dim int_new As Int64 = Convert.ToInt64(util.NullToNum(dr2(i)))
 
-                            Dim int_old As Int32 = Convert.ToInt32(util.NullToNum(tdx.Rows(0)(i)))
+                            Dim int_old As Int64 = Convert.ToInt64(util.NullToNum(tdx.Rows(0)(i)))
                             Dim st_new As String = dr2(i).ToString
                             Dim st_old As String = tdx.Rows(0)(i).ToString
 
@@ -194,6 +203,7 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
 
                 Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
                 Me.Close()
+                Exit Sub
             Finally
                 ' The connection is closed whether the update and the log succeed or fail.
                 cs.Close()
@@ -219,7 +229,7 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
             util.cfg(tej, sst)
         End If
 
-        ' Reached after a save and also when no row was found.
+        ' Reached only after a save.
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
