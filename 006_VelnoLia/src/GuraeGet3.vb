@@ -255,7 +255,7 @@ Public Class GuraeGet3
         Next nn
 
         '//이건 13 개의 값을 가진다.
-        If nCurLEVEL <> 1 Then
+        If nCurLEVEL > 1 Then
             ' Decimal Nothing is 0. This total includes all twelve months, even ones blanked
             ' above.
             Dim 합 As Decimal = Nothing
@@ -704,12 +704,8 @@ Public Class GuraeGet3
     Private Sub tb전기이월_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb전기이월.TextChanged
         '전기이월에서 마이너스가 들어 오지 않게한다.
         If drAT("-", tb전기이월.Text, False) > 0 OrElse drAT("- ", tb전기이월.Text, False) > 0 Then
-            ' Five backspaces are sent to the focused box. Each one changes the text and raises
-            ' this handler again until no match remains.
-            SendKey("{BACKSPACE}")
-            SendKey("{BACKSPACE}")
-            SendKey("{BACKSPACE}")
-            SendKey("{BACKSPACE}")
+            ' One backspace is sent to the focused box. It changes the text and raises
+            ' this handler again, which finds no match once the typed minus is gone.
             SendKey("{BACKSPACE}")
         End If
         '
