@@ -65,12 +65,20 @@ Partial Public Class GuraeGetPic
             If util.drAT("", p거래처명, False) > 0 Then
                 MsgBox("", MsgBoxStyle.Critical) : p거래처명 = util.STRT(p거래처명, "", "")
             End If
-            tqb.CommandText = "" & p거래처명 & "" & p관리코드 _
+            tqb.CommandText = "" & "?" & "" & "?" _
                     & "" & xPAY_T & "" & xIDX_R _
-                    & "" & xTableON거래처명 & "" & xTableON직원 & "" & xTableON거래처구분 & "" & xTableON지번 & "" & p전화 _
-                    & "" & p우편번호 & "" & p주소 & "" & p휴대폰 & "" & p이메일 _
+                    & "" & xTableON거래처명 & "" & xTableON직원 & "" & xTableON거래처구분 & "" & xTableON지번 & "" & "?" _
+                    & "" & "?" & "" & "?" & "" & "?" & "" & "?" _
                     & "" & xDMA2H_CUST_TYPE & "" & xDMA2H_G단가구분 & ""
+            tqb.Parameters.AddWithValue("?", If(p거래처명, ""))
+            tqb.Parameters.AddWithValue("?", If(p관리코드, ""))
+            tqb.Parameters.AddWithValue("?", If(p전화, ""))
+            tqb.Parameters.AddWithValue("?", If(p우편번호, ""))
+            tqb.Parameters.AddWithValue("?", If(p주소, ""))
+            tqb.Parameters.AddWithValue("?", If(p휴대폰, ""))
+            tqb.Parameters.AddWithValue("?", If(p이메일, ""))
             tqb.ExecuteNonQuery()
+            tqb.Parameters.Clear()
             tqb.CommandText = ""
             xIdx_NO = CInt(tqb.ExecuteScalar())
             tran.Commit()
