@@ -44,13 +44,20 @@ Partial Public Class GuraeGetPic
         ' table to expose a key column.
         tqc = New OleDbCommandBuilder(tqg)
         tqd = New DataTable
-        tqg.Fill(tqd)
+        Try
+            tqg.Fill(tqd)
+        Catch
+            oConn.Close()
+            Throw
+        End Try
 
-        ' With no matching row, only the message is shown. Execution still reaches the end of the
-        ' method, which sets DialogResult to OK and closes the form.
+        ' With no matching row, only the message is shown. The connection is closed and the
+        ' method returns without setting DialogResult, so the form stays open.
         If tqd.Rows.Count = 0 Then
+            oConn.Close()
             Me.Cursor = Cursors.Arrow
             MsgBox("해당 코드의 거래처 정보가 없습니다.", vbCritical)
+            Exit Sub
         Else
             Dim r As DataRow = tqd.Rows(0)
 
@@ -158,8 +165,8 @@ Partial Public Class GuraeGetPic
                         ' as text. As a result, a decimal shown as "5.00" in one row and "5" in
                         ' the other is not logged as a change.
                         Case "SYSTEM.DECIMAL".ToUpper, "SYSTEM.INT32".ToUpper, "SYSTEM.DOUBLE".ToUpper
-                            Dim n As Integer = Convert.ToInt32(util.NullToNum(r1(a)))
-                            Dim n0 As Integer = Convert.ToInt32(util.NullToNum(tqd.Rows(0)(a)))
+                            Dim n As Double = Convert.ToDouble(util.NullToNum(r1(a)))
+                            Dim n0 As Double = Convert.ToDouble(util.NullToNum(tqd.Rows(0)(a)))
                             Dim s As String = r1(a).ToString
                             Dim s0 As String = tqd.Rows(0)(a).ToString
                             If util.NullToNum(r1(a)) <> util.NullToNum(tqd.Rows(0)(a)) Then
