@@ -107,6 +107,7 @@ Partial Public Class GuraeGetPic
         outCLS.pWORK = tqh
         outCLS.WORK = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683340)
         outCLS.ShowDialog()
+        outCLS.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -123,6 +124,7 @@ Partial Public Class GuraeGetPic
         ' util.SUBS cuts the employee combo text starting at position 51, with a length large
         ' enough to reach the end. The remainder is turned into a number by util.drVAL.
         tqs = CInt(util.drVAL(util.SUBS(outCLS.cb사원고정.Text, 51, 10000000), True))
+        outCLS.Dispose()
     End Sub
 
     Private Sub tb이메일_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb이메일.GotFocus
@@ -368,6 +370,7 @@ Partial Public Class GuraeGetPic
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
             tpz_KeyUp(sender, e)
         End If
+        outCLS.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -379,6 +382,7 @@ Partial Public Class GuraeGetPic
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
             tpz_KeyUp(sender, e)
         End If
+        outCLS.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -390,6 +394,7 @@ Partial Public Class GuraeGetPic
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
             tpz_KeyUp(sender, e)
         End If
+        outCLS.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -401,6 +406,7 @@ Partial Public Class GuraeGetPic
         outCLS.pWORK = tqh
         outCLS.dt거래처 = tqe
         outCLS.ShowDialog()
+        outCLS.Dispose()
     End Sub
 
     Private Sub bt사진찾기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt사진찾기.Click
@@ -438,6 +444,7 @@ Partial Public Class GuraeGetPic
         Dim outCLS As New ZoomImage(Me.tb위치.Text)
         outCLS.Text = Me.tb위치.Text
         outCLS.ShowDialog()
+        outCLS.Dispose()
     End Sub
 
     Private Sub bturl입력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bturl입력.Click
