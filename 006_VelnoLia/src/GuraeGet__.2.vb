@@ -187,7 +187,9 @@ Public Class GuraeGet회계
 
         Me.Cursor = Cursors.WaitCursor
         Dim Conn As OleDbConnection = New OleDbConnection(ConnStr)
-        Conn.Open()
+        If pMulti > 0 Then
+            Conn = New OleDbConnection(al멀티커넥션(pMulti)(1))
+        End If
         ' The row is re-read here, so the OleDbCommandBuilder can generate the UPDATE that
         ' da회계.Update runs.
         da회계 = New OleDbDataAdapter("SELECT * FROM 회계관리 WHERE MOBID=" & MNO, Conn)
@@ -195,7 +197,7 @@ Public Class GuraeGet회계
         dt회계 = New DataTable
         da회계.Fill(dt회계)
         If dt회계.Rows.Count = 0 Then
-            Me.Cursor = Cursors.Arrow : MsgBox("저장실패", MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Arrow : MsgBox("저장실패", MsgBoxStyle.Critical) : Exit Sub
         Else
             With dt회계.Rows(0)
                 '--------------------------------------------------------------------------
@@ -207,6 +209,7 @@ Public Class GuraeGet회계
                 .Item("회계") = nNO
             End With
             Try
+                Conn.Open()
                 da회계.Update(dt회계)
                 sChange = ""
                 ' Both tables come from SELECT * on the same table, so column positions match.
