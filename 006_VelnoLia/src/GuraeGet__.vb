@@ -69,10 +69,10 @@ Public Class GuraeGet카드
 	End Sub
 
 	Private Sub GuraeGet카드_New(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-		' A stored value of 1 or 2 selects the 도로명 search and anything else selects 지번;
+		' A stored value of 3 selects the 건물명 search, 2 the 도로명 search and anything else 지번;
 		' rd검색_CheckedChanged writes the choice back.
-		If util.cfg숫자("등록_전표", "입력된전표번호", "") = 1 Then
-			rd도로명검색5.Checked = True
+		If util.cfg숫자("등록_전표", "입력된전표번호", "") = 3 Then
+			rd도로명검색6.Checked = True
 		ElseIf util.cfg숫자("등록_전표", "입력된전표번호", "") = 2 Then
 			rd도로명검색5.Checked = True
 		Else
@@ -262,7 +262,9 @@ Public Class GuraeGet카드
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
 		Dim con As New System.Data.OleDb.OleDbConnection(config.ConnStr)
-		con.Open()
+		If 멀티커넥션번호 > 0 Then
+			con = New System.Data.OleDb.OleDbConnection(config.al멀티커넥션(멀티커넥션번호)(1))
+		End If
 		' The row is re-read on a fresh connection, and the command builder generates the UPDATE
 		' that adp.Update uses.
 		adp = New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM bg거래처일반 WHERE 일련번호=" & pc코드, con)
@@ -274,6 +276,9 @@ Public Class GuraeGet카드
 		If dt.Rows.Count = 0 Then
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
 			MsgBox("수정하려는 데이타가 존재하지 않습니다", MsgBoxStyle.Critical)
+			DialogResult = Windows.Forms.DialogResult.Cancel
+			Me.Close()
+			Exit Sub
 		Else
 			Dim ii As Integer
 			Dim 수정내역 As String
@@ -312,6 +317,7 @@ Public Class GuraeGet카드
 			End With
 
 			Try
+				con.Open()
 				adp.Update(dt)
 
 				수정내역 = ""
@@ -343,6 +349,7 @@ Public Class GuraeGet카드
 				MsgBox(exp.Message, MsgBoxStyle.Critical)
 				DialogResult = Windows.Forms.DialogResult.Cancel
 				Me.Close()
+				Exit Sub
 			Finally
 				con.Close()
 			End Try
