@@ -137,6 +137,8 @@ Public Class GuraePrint
 
         '해당 양식이 변경되었는지 Check
         If CHK_FORM(X열수, arFIELD.GetUpperBound(0), FormNAME, "") = False Then
+            Me.Cursor = Cursors.Arrow
+            PrintForm.Dispose()
             Exit Sub
         End If
 
@@ -179,6 +181,7 @@ Public Class GuraePrint
 
         '쿼리로 추출한다
         cn.Open()
+        Try
 
         '거래처 직접선택한경우 ..
         If ck거래처직접선택.Checked And cfgIDX거래처 <> "" Then
@@ -196,7 +199,7 @@ Public Class GuraePrint
         '양식필드명을 적용하여 쿼리를...
         sSQL = "SELECT * FROM " & cfgTABLE & " " & dbSQL & " ORDER BY " & wTable
         '출력순서가 상이명일경우 상호를 대신하여...
-        If cb거래처정렬.SelectedIndex + 1 = 13 Then sSQL = "SELECT *,상호 상이명 FROM " & cfgTABLE
+        If cb거래처정렬.SelectedIndex + 1 = 13 Then sSQL = "SELECT *,상호 상이명 FROM " & cfgTABLE & " " & dbSQL & " ORDER BY " & wTable
         '코맨드 객체 생성
         Dim daCUST As New OleDbDataAdapter(sSQL, cn)
         Dim drCUST As New DataTable
@@ -293,7 +296,9 @@ Public Class GuraePrint
                 Next i
             End With
         Next j
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         If PrintForm.fp.Sheets(0).RowCount = 0 Then
             Me.Cursor = Cursors.Arrow
@@ -324,6 +329,7 @@ Public Class GuraePrint
                                                          PrintForm.fp.Sheets(0).Cells(Rint, 4).Text, _
                                                          PrintForm.fp.Sheets(0).Cells(Rint, 5).Text, "", ""})
                         Next
+                        PrintForm.Dispose()
                         Me.Cursor = Cursors.Arrow
                         xSMS연동금지 = False
                         '휴대폰문자메시지 전송
