@@ -57,8 +57,6 @@ Partial Public Class HABGE
         '전체
         vsn = New frmPRINT
 
-        config.al독립폼.Add(New Object() {vsn, ""})
-
 
         With vsn
             'ㅇ필드타이틀
@@ -242,12 +240,15 @@ Partial Public Class HABGE
         ' is cancelled, the connection is closed and the cursor restored before leaving.
         vConn = New OleDbConnection(config.ConnStr)
         vConn.Open()
+        Try
 
         If config.svFACC_JEGO = 3 Then
             fr선입선출 = New frm선입선출(vConn, drLEFT(vsc, 2) & "", drLEFT(vsc, 2) & "", kjARR이월, True)
             If fr선입선출.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 kjARR이월 = fr선입선출.GIARR
+                fr선입선출.Dispose()
             Else
+                fr선입선출.Dispose()
                 vConn.Close()
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 Exit Sub
@@ -310,8 +311,10 @@ Partial Public Class HABGE
 
         ' The reader is closed before its connection; everything below works only on the in-memory
         ' arrays.
-        vrx.Close()
-        vConn.Close()
+        Finally
+            If vrx IsNot Nothing Then vrx.Close()
+            vConn.Close()
+        End Try
 
         '코드별 증감 금액 산정
         For VSROW = 10 To VS장비분류
@@ -425,6 +428,7 @@ Partial Public Class HABGE
         ' If the setting reads 0, the preview opens as an MDI child of the main form; otherwise it
         ' opens as a standalone window.
         If cfg숫자("자동입력", "2010년대", "") = 0 Then vsn.MdiParent = config.n메인폼
+        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Show()
 
     End Sub
