@@ -11,8 +11,6 @@ Partial Public Class HABGE
         ' its sheet, so it must exist before any cell is written.
         vsn = New frmPRINT
 
-        ' Registers the print form in config.al독립폼, paired with an empty string.
-        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Text = Me.Text & SParc.Main.ProCode.FncCode(1786330)
         vsn.Title = Me.Text
         vsn.c환경폭디폴트 = SParc.Main.ProCode.FncCode(1786344)
@@ -143,6 +141,7 @@ Partial Public Class HABGE
         ' The connection stays open through the optional first-in-first-out dialog and the reader
         ' loop. It is closed on cancel and after reading.
         cnn.Open()
+        Try
 
         '결산잔액적용..초기이월량 (매출단가)  '선입선출시 현재월 이후 잔월의 매출단가 변경을 위해
         If config.svFACC_JEGO = 3 Then
@@ -152,8 +151,9 @@ Partial Public Class HABGE
             Dim ofrm As New frm선입선출(cnn, vsc & SParc.Main.ProCode.FncCode(1787654), ENDDAY(vsc & SParc.Main.ProCode.FncCode(1787664)), dXX10, False)
             If ofrm.ShowDialog = DialogResult.OK Then
                 dXX10 = ofrm.GIARR
+                ofrm.Dispose()
             Else
-                cnn.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
+                ofrm.Dispose() : cnn.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
             End If
         End If
         '처리
@@ -203,7 +203,10 @@ ato1:
                 Y0(40, 3) += dXX10(IO1 - 40, 2)
             End If
         Loop
-        vrx.Close() : cnn.Close()
+        Finally
+            If vrx IsNot Nothing Then vrx.Close()
+            cnn.Close()
+        End Try
 
         Dim a_str As String
         For IO1 = 10 To IO0
@@ -352,6 +355,8 @@ ato1:
             vsn.MdiParent = config.n메인폼
         End If
 
+        ' Registers the print form in config.al독립폼, paired with an empty string.
+        config.al독립폼.Add(New Object() {vsn, ""})
         ' Show returns immediately, so this method ends while the preview stays open.
         vsn.Show()
 
