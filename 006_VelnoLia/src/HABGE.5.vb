@@ -17,9 +17,6 @@ Partial Public Class HABGE
         ' When e6EgGHlmH returns False the method ends before any window is created or registered.
         If e6EgGHlmH(9532) = False Then Exit Sub
         vsn = New frmPRINT
-        ' The new window is added to config.al독립폼 with an empty second element before any data is
-        ' read, so it is registered even when a later check makes the method exit.
-        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Text = Me.Text : vsn.Title = Me.Text
         vsn.c환경폭디폴트 = eaFkVdCf4(1788272)
         vsn.c환경폰트디폴트 = eaFkVdCf4(1788318)
@@ -58,12 +55,12 @@ Partial Public Class HABGE
             frm.ShowDialog()
             ' Any result other than OK disposes the dialog and cancels the whole report; on OK the
             ' dialog is disposed as well.
-            If frm.DialogResult <> System.Windows.Forms.DialogResult.OK Then frm.Dispose() : Exit Sub
+            If frm.DialogResult <> System.Windows.Forms.DialogResult.OK Then frm.Dispose() : vsn.Dispose() : Exit Sub
             frm.Dispose()
         End If
         ' Both years must pass MISUCHECK; if either returns False, nothing is read.
-        If MainUt.MISUCHECK(eaFkVdCf4(1788600), Me.vsd, Nothing) = False Then Exit Sub
-        If MainUt.MISUCHECK(eaFkVdCf4(1788614), Me.vsf, Nothing) = False Then Exit Sub
+        If MainUt.MISUCHECK(eaFkVdCf4(1788600), Me.vsd, Nothing) = False Then vsn.Dispose() : Exit Sub
+        If MainUt.MISUCHECK(eaFkVdCf4(1788614), Me.vsf, Nothing) = False Then vsn.Dispose() : Exit Sub
         ' AR1 and AR2 are indexed by account position in config.GURARR, using columns 1 and 2 for
         ' the two amount sides and column 3 for the net; column 0 is never used, and every cell
         ' starts at zero.
@@ -127,15 +124,18 @@ Partial Public Class HABGE
         ' command and the reader live in the form fields vrv and vrx.
         cnn.Open()
         vrv = cnn.CreateCommand
+        Try
         If config.svFACC_JEGO = 3 Then '선입선출법 관련
             ' The dialog receives the open connection, a start string, the period end from
             ' util.ENDDAY and the current-year array; only OK replaces aGI1 with its GIARR.
             Dim frm As New frm선입선출(cnn, Me.vsd & eaFkVdCf4(1789680), util.ENDDAY(Me.vsd & eaFkVdCf4(1789690)), aGI1, False)
             If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 aGI1 = frm.GIARR
+                frm.Dispose()
             Else
                 ' Cancelling closes the connection and restores the cursor before leaving, so no
                 ' query runs.
+                frm.Dispose()
                 cnn.Close()
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
@@ -146,7 +146,9 @@ Partial Public Class HABGE
                 frm = New frm선입선출(cnn, Me.vsf & eaFkVdCf4(1789700), util.ENDDAY(Me.vsf & eaFkVdCf4(1789710)), aGI2, False)
                 If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                     aGI2 = frm.GIARR
+                    frm.Dispose()
                 Else
+                    frm.Dispose()
                     cnn.Close()
                     Me.Cursor = Cursors.Arrow
                     Exit Sub
@@ -413,10 +415,17 @@ NextRecord2:
         vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790676), True)).Text = util.TRG(aGW(19, 1) + aG3, config.xxPICGUM, eaFkVdCf4(1790684))
         vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790690), True)).Text = util.TRG(aGW(19, 6) + aD, config.xxPICGUM, eaFkVdCf4(1790698))
 
+        Finally
+            vrv.Dispose() : cnn.Dispose()
+        End Try
+
         Me.Cursor = Cursors.Arrow
         ' When the cfg숫자 setting is 0 the report opens as an MDI child of config.n메인폼; otherwise
         ' it opens as a separate window, and in both cases it opens without blocking this form.
         If util.cfg숫자(eaFkVdCf4(1790704), eaFkVdCf4(1790720), "") = 0 Then vsn.MdiParent = config.n메인폼
+        ' The new window is added to config.al독립폼 with an empty second element just before it is
+        ' shown.
+        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Show()
     End Sub
 #End Region
