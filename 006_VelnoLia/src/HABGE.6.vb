@@ -10,10 +10,9 @@ Partial Public Class HABGE
     ''' before any statement row is written and before the window is shown.
     ''' </summary>
     Private Sub PR_제조원가명세서인쇄_년월()
-        ' A new print form is created on every call and is added to config.al독립폼, paired with an
-        ' empty string, before any check that can exit.
+        ' A new print form is created on every call; it is added to config.al독립폼, paired with an
+        ' empty string, just before it is shown.
         vsn = New frmPRINT
-        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Text = Me.Text
         vsn.Title = Me.Text
         vsn.c환경폭디폴트 = ""
@@ -160,6 +159,7 @@ Partial Public Class HABGE
             fMisu.ShowDialog()
             If fMisu.DialogResult <> Windows.Forms.DialogResult.OK Then
                 fMisu.Dispose()
+                vsn.Dispose()
                 Exit Sub
             End If
             fMisu.Dispose()
@@ -178,6 +178,7 @@ Partial Public Class HABGE
             fMisu.ShowDialog()
             If fMisu.DialogResult <> Windows.Forms.DialogResult.OK Then
                 fMisu.Dispose()
+                vsn.Dispose()
                 Exit Sub
             End If
             fMisu.Dispose()
@@ -186,9 +187,11 @@ Partial Public Class HABGE
         ' These checks run in every mode, including mode 2. A False result exits before the
         ' database connection is opened.
         If MainUt.MISUCHECK("5", vse, Nothing) = False Then
+            vsn.Dispose()
             Exit Sub
         End If
         If MainUt.MISUCHECK("11", vsg, Nothing) = False Then
+            vsn.Dispose()
             Exit Sub
         End If
 
@@ -197,6 +200,7 @@ Partial Public Class HABGE
         ' This one connection is shared by the costing dialogs and by every command run through
         ' vrv. It is closed on each cancel path and at 344.
         C = New System.Data.OleDb.OleDbConnection(config.ConnStr)
+        Try
         C.Open()
         vrv = C.CreateCommand
         If config.svFACC_JEGO <> 2 Then
@@ -207,9 +211,12 @@ Partial Public Class HABGE
             f선입선출 = New frm선입선출(C, vsd & "01", ENDDAY(vse & ",12"), DAE1, bJEGO3)
             If f선입선출.ShowDialog = Windows.Forms.DialogResult.OK Then
                 DAE1 = f선입선출.GIARR
+                f선입선출.Dispose()
             Else
+                f선입선출.Dispose()
                 C.Close()
                 Cursor = Cursors.Arrow
+                vsn.Dispose()
                 Exit Sub
             End If
             ' When both ranges are identical the second costing run is skipped, and DAE2 gets its
@@ -219,9 +226,12 @@ Partial Public Class HABGE
                 f선입선출 = New frm선입선출(C, vsf & "01", ENDDAY(vsg & ",12"), DAE2, bJEGO3)
                 If f선입선출.ShowDialog = Windows.Forms.DialogResult.OK Then
                     DAE2 = f선입선출.GIARR
+                    f선입선출.Dispose()
                 Else
+                    f선입선출.Dispose()
                     C.Close()
                     Cursor = Cursors.Arrow
+                    vsn.Dispose()
                     Exit Sub
                 End If
             End If
@@ -297,15 +307,15 @@ Partial Public Class HABGE
             Next
         End While
         vrx.Close()
-        ' In modes 1 and 2, DAE1 rows 1 to 5 are reloaded from the codes 1 to 5. iROW counts
-        ' records as they are read, so DAE1 row n holds the n-th record the reader returns.
+        ' In modes 1 and 2, DAE1 rows 1 to 5 are reloaded from the codes 1 to 5. iROW takes
+        ' each record's code, so DAE1 row n holds the record for code n.
         If config.svFACC_JEGO = 1 Or config.svFACC_JEGO = 2 Then
             iROW = 0
             vrv.CommandText = "select * from 잔액" & drLEFT(vsd, 2) & " where 과목코드 between 1 and 5"
             vrx = vrv.ExecuteReader
             While vrx.Read
                 k = vrx.Item("과목코드")
-                iROW = iROW + 1
+                iROW = k
                 ' Column 1 starts from H00 and adds H minus S for the months before the period's
                 ' first month; it runs zero times when that month is 1. Column 2 starts from S00
                 ' and adds H minus S for months 1 through the closing month. For example, a first
@@ -399,7 +409,7 @@ Partial Public Class HABGE
                 vrx = vrv.ExecuteReader
                 While vrx.Read
                     k = vrx.Item("과목코드")
-                    iROW = iROW + 1
+                    iROW = k
                     DAE2(iROW, 1) = vrx.Item("H00")
                     DAE2(iROW, 2) = vrx.Item("S00")
                     TIGI1MONTH = MONTH(CTOD(YEAR4(vsf & "-01")))
@@ -423,7 +433,9 @@ Partial Public Class HABGE
         End If
         ' After this point only the arrays are used; the grid is built without any further
         ' database access.
+        Finally
         C.Close()
+        End Try
         Cursor = Cursors.Arrow
         ' The grid is emptied and rows are appended one at a time, so vsm always holds the index
         ' of the newest row.
@@ -769,6 +781,7 @@ Partial Public Class HABGE
         If cfg숫자("HNM", "MONEYUNIT", "") = 0 Then
             vsn.MdiParent = config.n메인폼
         End If
+        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Show()
     End Sub
 
