@@ -36,6 +36,7 @@ Partial Public Class HelpInstall
     Private Sub bt세부내용보기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt세부내용보기.Click
         ' The selected index is used directly as a row index into dt, matching the order the items
         ' were added in.
+        If Me.cb자주사용.SelectedIndex < 0 Then Exit Sub
         Me.F브라우저(CInt(Me.dt.Rows(Me.cb자주사용.SelectedIndex).Item("cid")))
     End Sub
 
