@@ -211,7 +211,7 @@ Partial Public Class ILEST
                         임료합 += 수량
                     End If
 
-                    .Cells(i, 0).ColumnSpan = .RowCount
+                    .Cells(i, 0).ColumnSpan = .ColumnCount
 
                     Dim s As String
                     ' 지번 is appended only when this setting is 0. With an empty s, ("   " &
@@ -239,10 +239,10 @@ Partial Public Class ILEST
                     ' 0, while 규격 always prints.
                     If cfgDANGA_PR = 0 Then
                         .Cells(i, 2).Text = Fps전표.Cells(j, f전표.pos("x수량", True, True)).Text
-                        ' Setting 0 formats the TRG result of the two row values; any other value
-                        ' copies the 금액만 cell text as shown on the voucher.
+                        ' Setting 0 formats the row's 단가 with TRG; any other value copies the
+                        ' 금액만 cell text as shown on the voucher.
                         If cfg숫자("미니프린터출력양식", "품목의단가", "") = 0 Then
-                            .Cells(i, 4).Text = TRG(수량 + 단가, xxPICGUM, "")
+                            .Cells(i, 4).Text = TRG(단가, xxPICGUM, "")
                         Else
                             .Cells(i, 4).Text = Fps전표.Cells(j, f전표.pos("금액만", True, True)).Text
                         End If
