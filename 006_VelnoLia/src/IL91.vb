@@ -95,10 +95,12 @@ Partial Public Class Tio전표찾기
                         junData = SUBS(.Cells(i, apah.pos("확정_대체분개", True, True)).Text, 3, 10000000)
                         mJunNo = CInt(drVAL(.Cells(i, apah.pos("확정_전표번호", True, True)).Text, True))
                         apag = .Cells(i, apah.pos("확정_주영구분", True, True)).Text
+                        a대표일자 = .Cells(i, apah.pos("대표", True, True)).Text
+                        If a대표일자 = "대표" Or a대표일자 = "사용중" Then MsgBox("대표일자는 이동시킬수 없어요") : Exit Sub
                         ' A row in il91 for this CompID and JunNo means another PC holds the slip,
                         ' and the whole move stops at the first such slip.
                         aozj = ParamConn.CreateCommand
-                        aozj.CommandText = "select sb0.성명" &
+                        aozj.CommandText = "select sb0.성명, 접속시간" &
                         " from il91 as il91" &
                         " left join sb0 as sb0" &
                         " on il91.grpCompID = sb0.번호" &
@@ -181,8 +183,8 @@ Partial Public Class Tio전표찾기
             aozj.Parameters.Add("@PumPath", OleDbType.VarWChar, 255)
             aozj.Parameters.Add("@단위포장수", OleDbType.Integer)
 
-            ' Copy pass. A row marked 대표 or 사용중 stops the move at that row, but slips on earlier
-            ' rows have already been written and logged by then.
+            ' Copy pass. A row marked 대표 or 사용중 stops the move at that row; such rows are
+            ' already refused in the validation pass before anything is written.
             For i = 0 To .fps.RowCount - 1
                 With .fps
                     If .Cells(i, 0).Value = True AndAlso .Rows(i).Visible Then
