@@ -43,6 +43,7 @@ Partial Public Class ILEST
             ' If the sheet cannot be read, the user sees a message naming the sheet and
             ' nothing is written.
             MsgBox(sheetName & xxENV.eaFkVdCf4(1812904))
+            vzConn.Close()
             Exit Sub
         End Try
         Dim vzTitle = ""
@@ -100,6 +101,7 @@ Partial Public Class ILEST
         ' the customer, supplier, item and category lookups inside the row loop all read
         ' through it.
         Dim connST02 As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
+        Try
         connST02.Open()
         ' The customer fields come from GuraeReadFast keyed by mCust, with one field name per
         ' call; the customer name itself comes from mCustName rather than a lookup.
@@ -313,9 +315,11 @@ Partial Public Class ILEST
         ' vyn is called once, last, with the same command, table and sheet name after all
         ' values have been passed.
         Call vyn(vzCmd, vzTable, sheetName)
-        ' Both connections are closed only on this path, after vyn returns.
-        vzConn.Close()
-        connST02.Close()
+        ' Both connections are closed after vyn returns, or when any step above throws.
+        Finally
+            vzConn.Close()
+            connST02.Close()
+        End Try
     End Sub
 
 End Class
