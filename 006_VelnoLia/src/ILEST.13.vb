@@ -18,8 +18,8 @@ Partial Public Class ILEST
         ' touching the preview or the connection.
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(9680) Then
             ' These accumulators are reset on every call. vxo, vxp and vxq later take the
-            ' slip-wide quantity, value and sum totals. vxr and vxt take converted values for the
-            ' special-industry case, and vxs is printed in the totals row as it stands.
+            ' slip-wide quantity, value and sum totals. vxr, vxs and vxt take converted values for
+            ' the special-industry case.
             vxo = 0
             vxp = 0
             vxq = 0
@@ -181,14 +181,15 @@ Partial Public Class ILEST
                 ' Rows with no positive item code are skipped for paging and conversion. They
                 ' still reach the slip-wide totals below.
                 If cBL > 0 Then
-                    ' In the special-industry case, vxc and vxf are converted per row and summed
-                    ' into vxr and vxt. The vxd value computed here is replaced again during the
-                    ' second pass.
+                    ' In the special-industry case, vxc, vxd and vxf are converted per row and
+                    ' summed into vxr, vxs and vxt. The vxd value computed here is replaced again
+                    ' during the second pass.
                     If MainUt.F특수업종(17) Then
                         vxc = ILUTIL.F철강통합_변환(ccc, cBL, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818848), curEA, curGUM, curVAL, curTT)
                         vxd = ILUTIL.F철강통합_변환(ccc, cBL, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818864), curEA, curGUM, curVAL, curTT)
                         vxf = ILUTIL.F철강통합_변환(ccc, cBL, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818882), curEA, curGUM, curVAL, curTT)
                         vxr = vxr + util.drVAL(vxc, True)
+                        vxs = vxs + util.drVAL(vxd, True)
                         vxt = vxt + util.drVAL(vxf, True)
                     End If
                 End If
