@@ -124,6 +124,7 @@ Partial Public Class ILEST
                     End If
                 End If
             Next
+            If vx = -1 Then SIGN("인쇄할 자료가 없습니다!", 2, "", True, False, True) : Exit Sub
             With vxk.Fp.Sheets(vx)
                 If jx = 5 Then
                     jx = 44
