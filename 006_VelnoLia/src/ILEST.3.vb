@@ -142,8 +142,8 @@ Partial Public Class ILEST
         '----- 현재 위치: 20번째열
         ck관리코드고정양식.Checked = BooIF(SUBS(vxj, 20, 1) = "1", True, False)
         ctm계좌번호.Checked = BooIF(SUBS(vxj, 21, 1) = "1", True, False)
-        ck합계표시.Checked = BooIF(SUBS(vxj, 22, 1) = "1", False, True)
-        ck공급가부가세표시.Checked = BooIF(SUBS(vxj, 23, 1) = "1", False, True)
+        ck합계표시.Checked = BooIF(SUBS(vxj, 22, 1) = "1", True, False)
+        ck공급가부가세표시.Checked = BooIF(SUBS(vxj, 23, 1) = "1", True, False)
         '----- 현재 위치: 24번째열
         ctm거래처주소.Checked = BooIF(SUBS(vxj, 24, 1) = "1", True, False)
         ctm거래처이메일.Checked = BooIF(SUBS(vxj, 25, 1) = "1", True, False)
@@ -173,7 +173,7 @@ Partial Public Class ILEST
         ctm사원비고.Checked = BooIF(SUBS(vxj, 36, 1) = "1", True, False)
         ctm사원비고.Text = SaName("bigo") & " "
 
-        ck사용자엑셀파일2.Checked = BooIF(SUBS(vxj, 37, 1) = "1", True, False)
+        ck사용자엑셀파일2.Checked = BooIF(SUBS(vxj, 37, 1) = "1" AndAlso ck사용자엑셀파일2.Enabled, True, False)
         ' Saved texts are restored only when all three boxes are still blank after trimming, so
         ' text already in them at load time is not overwritten.
         If (tb기타1.Text & tb기타2.Text & tb제목.Text).Trim = "" AndAlso ck기타제목기억.Checked Then
