@@ -29,7 +29,7 @@ Partial Public Class ILEST
         Me.myFp.Hide() : Me.myMINI.Hide()
 
 
-        Dim mCon As New OleDbConnection(ConnStr)
+        Using mCon As New OleDbConnection(ConnStr)
         mCon.Open()
         Dim mCmd As OleDbCommand = mCon.CreateCommand
         mCmd.CommandText = "Select * FROM BasicILS WHERE jDate=? And JNO=? AND CUST=? AND GJNO=?"
@@ -38,7 +38,7 @@ Partial Public Class ILEST
         mCmd.Parameters.AddWithValue("@JNO", InWorkKind)
         mCmd.Parameters.AddWithValue("@CUST", mCust)
         mCmd.Parameters.AddWithValue("@GJNO", mJunNo)
-        Dim mRd As OleDbDataReader = mCmd.ExecuteReader
+        Using mRd As OleDbDataReader = mCmd.ExecuteReader
 
         ' Only the first matching row is read. With no row, vwt keeps its earlier value, 0 on a
         ' new form, so bt인쇄 inserts.
@@ -56,20 +56,22 @@ Partial Public Class ILEST
             Me.tb건명.Text = vwu
             ' Both dates and the title are cut from fixed positions in the one 납품기한 text that bt인쇄
             ' builds.
-            Me.dt납기.Value = CTOD(SUBS(vwv, 1, 8))
-            Me.dt유효.Value = CTOD(SUBS(vwv, 10, 8))
+            Me.dt납기.Value = CTOD(SUBS(vwv, 1, 10))
+            Me.dt유효.Value = CTOD(SUBS(vwv, 14, 10))
             Me.tb납품장소.Text = vww
             ' Deposit and interim payment share the one 지급조건 text and are cut out by position.
             Me.tb계약금.Text = TRG(drVAL(SUBS(vwx, 1, 10)), xxPICGUM, "<Z,ZZZ,ZZZ,ZZZ")
-            Me.tb중도금.Text = TRG(drVAL(SUBS(vwx, 12, 10)), xxPICGUM, "<Z,ZZZ,ZZZ,ZZZ")
+            Me.tb중도금.Text = TRG(drVAL(SUBS(vwx, 14, 10)), xxPICGUM, "<Z,ZZZ,ZZZ,ZZZ")
             Me.tb기타1.Text = vwz
             Me.tb기타2.Text = vxa
-            Me.tb제목.Text = SUBS(vwv, 18, 11)
+            Me.tb제목.Text = SUBS(vwv, 24, 11)
             Me.tb주문번호.Text = NullToStr(mRd.Item("주문번호"))
         End If
         If Me.tb기타1.Text = "" Then Me.tb기타1.Text = p기타1
         If Me.tb기타2.Text = "" Then Me.tb기타2.Text = p기타2
         mRd.Close() : mCon.Close()
+        End Using
+        End Using
     End Sub
 
     ''' <summary>
@@ -96,10 +98,10 @@ Partial Public Class ILEST
 
         vwu = Me.tb건명.Text
 
-        ' For special trade 38 with the delivery box unchecked, eight spaces stand in for the
+        ' For special trade 38 with the delivery box unchecked, ten spaces stand in for the
         ' delivery date, so the validity date and title keep their positions.
         If MainUt.F특수업종(38) AndAlso Me.ck납품예정일.Checked = False Then
-            vwv = SPACE(8) & "   " & DTOC(Me.dt유효.Value) & Me.tb제목.Text
+            vwv = SPACE(10) & "   " & DTOC(Me.dt유효.Value) & Me.tb제목.Text
         Else
             vwv = DTOC(Me.dt납기.Value) & "   " & DTOC(Me.dt유효.Value) & Me.tb제목.Text
         End If
@@ -113,7 +115,7 @@ Partial Public Class ILEST
         Dim mCon As New OleDbConnection(ConnStr)
         mCon.Open()
         Dim mCmd As OleDbCommand = mCon.CreateCommand
-        ' A positive 번호 from F초기화 means a row exists, so it is updated by 번호; otherwise a new row
+        ' A positive 번호 from F초기화 or an earlier insert means a row exists, so it is updated by 번호; otherwise a new row
         ' is inserted under the order's key fields.
         If vwt > 0 Then
             mCmd.CommandText = "Update BasicILS SET 건명=?,납품기한=?,납품장소=?,지급조건=?,일정=?,기타1=?,기타2=? Where 번호=?"
@@ -127,8 +129,8 @@ Partial Public Class ILEST
             mCmd.Parameters.AddWithValue("@번호", vwt)
         Else
             mCmd.CommandText = "Insert Into BasicILS " &
-              "(jDate,jNO,gJNO,CUST,건명,납품기한,납품장소,지급조건,일정) " &
-            "values(?,?,?,?,?,?,?,?,?)"
+              "(jDate,jNO,gJNO,CUST,건명,납품기한,납품장소,지급조건,일정,기타1,기타2) " &
+            "values(?,?,?,?,?,?,?,?,?,?,?)"
             mCmd.Parameters.AddWithValue("@jDate", If(YEAR4(mDate), ""))
             mCmd.Parameters.AddWithValue("@jNO", InWorkKind)
             mCmd.Parameters.AddWithValue("@gJNO", mJunNo)
@@ -138,9 +140,20 @@ Partial Public Class ILEST
             mCmd.Parameters.AddWithValue("@납품장소", If(vww, ""))
             mCmd.Parameters.AddWithValue("@지급조건", If(vwx, ""))
             mCmd.Parameters.AddWithValue("@일정", If(vwy, ""))
+            mCmd.Parameters.AddWithValue("@기타1", If(vwz, ""))
+            mCmd.Parameters.AddWithValue("@기타2", If(vxa, ""))
         End If
         Try
             mCmd.ExecuteNonQuery()
+            If vwt <= 0 Then
+                mCmd.Parameters.Clear()
+                mCmd.CommandText = "Select 번호 FROM BasicILS WHERE jDate=? And JNO=? AND CUST=? AND GJNO=?"
+                mCmd.Parameters.AddWithValue("@jDate", If(YEAR4(mDate), ""))
+                mCmd.Parameters.AddWithValue("@JNO", InWorkKind)
+                mCmd.Parameters.AddWithValue("@CUST", mCust)
+                mCmd.Parameters.AddWithValue("@GJNO", mJunNo)
+                vwt = CInt(mCmd.ExecuteScalar())
+            End If
         Catch ex As Exception
             ' On failure the connection is closed, the cursor restored and the message shown, and
             ' nothing is printed.
