@@ -269,6 +269,7 @@ Partial Public Class ILEST
         ' and it is closed right after the loop.
         WorkDBCon = New OleDb.OleDbConnection(config.ConnStr)
         WorkDBCon.Open()
+        Try
 
         Dim 송장담당자 As String : 송장담당자 = vys(WorkDBCon)
 
@@ -544,7 +545,9 @@ Partial Public Class ILEST
         Next
 
         ' The connection is no longer needed. The totals come from the sums built in the loop.
-        WorkDBCon.Close()
+        Finally
+            WorkDBCon.Close()
+        End Try
         ' One extra row is added after the items for the totals or the closing line.
         With vxk.fp.Sheets(0)
             .RowCount = .RowCount + 1
