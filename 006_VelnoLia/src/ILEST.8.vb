@@ -8,6 +8,7 @@ Partial Public Class ILEST
         ' ShowDialog is modal, so this form waits until the dialog closes; the dialog's result is
         ' not used.
         dlg.ShowDialog()
+        dlg.Dispose()
     End Sub
 
     Private Sub Form_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
