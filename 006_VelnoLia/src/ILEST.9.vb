@@ -42,6 +42,7 @@ Partial Public Class ILEST
 
         vLink = New OleDb.OleDbConnection(ConnStr)
         vLink.Open()
+        Try
 
         With vxk.fp.Sheets(0)
             .Cells(rXLS(5), cXLS("A"), rXLS(18), cXLS("F")).CellType = TxtCell
@@ -63,7 +64,7 @@ Partial Public Class ILEST
                 Case 5 '공백
                     .Cells(rXLS(5), cXLS("A")).Text = ""
                 Case 6 '년월일 분리
-                    .Cells(rXLS(5), cXLS("A")).Text = YEAR4(mDate) & "년" & YOIL(CTOD(mDate), False) & "월"
+                    .Cells(rXLS(5), cXLS("A")).Text = SUBS(YEAR4(mDate), 1, 4) + "년 " + SUBS(YEAR4(mDate), 6, 2) + "월 " + SUBS(YEAR4(mDate), 9, 2) + "일"
             End Select
             .Cells(rXLS(5), cXLS("B")).Text = STRZERO(mJunNo, 4)
             .Cells(rXLS(5), cXLS("C")).Text = SaReadFast(vLink, "농기센타", mSa, True)
@@ -100,7 +101,9 @@ Partial Public Class ILEST
             .Cells(rXLS(18), cXLS("J")).Text = TRG(단가 + 부가세, xxPICGUM, "").Trim
         End With
 
-        vLink.Close()
+        Finally
+            vLink.Close()
+        End Try
         Page = 0
         vxk.is그대로찍기모드 = True
         vxk.is계산서 = True
