@@ -80,7 +80,7 @@ Partial Public Class ILGEPR
 
         ReDim wcv.spEXTEND(-1, -1)
         wcv.fp정의(True, True)                            '엉뚱한 숫자 들어감
-        Dim conMy As New OleDb.OleDbConnection(ConnStr)
+        Using conMy As New OleDb.OleDbConnection(ConnStr)
         conMy.Open()
         ' If the slips cannot be read, the method leaves before any sheet is filled.
         If F전표읽기(conMy, True) = False Then Cursor = Cursors.Arrow : wdh(False) : Exit Sub
@@ -172,7 +172,7 @@ Partial Public Class ILGEPR
                                         iMargin = ITEMMARG(iSAEOP, ZPRICE, 원가, vAMT)
                                         iMargin = -iMargin
                                     Else
-                                        iMargin = 0
+                                        iMargin = 0 : 원가 = 0
                                     End If
                                     완불 = -ABS(iWanBul)
                                     ' Payment values are forced negative whatever their stored
@@ -190,7 +190,7 @@ Partial Public Class ILGEPR
                                     End If
                                 End If
                             Else
-                                iMargin = 0 : 시작잔액 = 0
+                                iMargin = 0 : 시작잔액 = 0 : 원가 = 0 : ITEMDC = 0 : 완불 = 0 : 순이수금 = 0 : 체크 = 0
                             End If
                             ' Each configured column takes its value from the code in spFIELD
                             ' column 3. An unknown code leaves that cell untouched.
@@ -227,9 +227,10 @@ Partial Public Class ILGEPR
                                         ' The W_SAVE prefix is added only when GURAE is positive.
                                         Dim T As String = "" : If GURAE > 0 Then T &= "[" & NullToStr(dv전표(idx)("W_SAVE")) & "]"
                                         oVal = T & ZNAME
-                                    ' ITEM and MARGR get a value only for a positive SNO.
-                                    Case "ITEM" : If iSAEOP > 0 Then oVal = 체크
-                                    Case "MARGR" : If iSAEOP > 0 Then oVal = ZPRICE
+                                    ' ITEM and MARGR get a value only for a positive SNO, else 0
+                                    ' (TRA takes no "" in a formatted column).
+                                    Case "ITEM" : If iSAEOP > 0 Then oVal = 체크 Else oVal = 0
+                                    Case "MARGR" : If iSAEOP > 0 Then oVal = ZPRICE Else oVal = 0
                                     Case "외상" : oVal = ITEMDC
                                     Case "완불" : oVal = 완불
                                     Case "JODATE" : oVal = NullToStr(dv전표(idx)("JODATE"))
@@ -264,7 +265,7 @@ Partial Public Class ILGEPR
             ' Moves mday on by one day, back into the text format the loop compares.
             mday = DTOC(CTOD(YEAR4(mday)).AddDays(1), False, 0)
         Loop
-        conMy.Close()
+        End Using
         wcb = True
     End Sub
 #Region " Windows 폼 디자이너에서 생성된 코드 "
