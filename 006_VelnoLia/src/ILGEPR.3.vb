@@ -51,7 +51,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
         wcv.fp.Sheets.Remove(wcv.fpS)
 
         Dim cn As New OleDb.OleDbConnection(ConnStr) : cn.Open()
-        If F전표읽기(cn, True) = False Then : Me.Cursor = System.Windows.Forms.Cursors.Arrow
+        If F전표읽기(cn, True) = False Then : cn.Close() : Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Call wdh(False) : Exit Sub
         End If
 
