@@ -125,7 +125,7 @@ Partial Public Class ILGEPR
                 ' This replaces the RowFilter of the shared dv전표 view. The voucher list below sets
                 ' its own filter before reading, so this one does not carry over into that
                 ' section.
-                dv전표.RowFilter = "작성일 <= 'AA' AND ID >= " & 21 & " AND ID <= " & 13
+                dv전표.RowFilter = "작성일 <= 'AA' AND ID >= " & 13 & " AND ID <= " & 21
                 마감.M금월수주누계 = 0 : 마감.M금월발주누계 = 0
                 ' Only rows with ID 21 or 13 contribute; other IDs passing the filter are skipped.
                 ' The results are written back into 마감.M금월수주누계 and M금월발주누계, which are zeroed just
@@ -453,6 +453,7 @@ Partial Public Class ILGEPR
 
             config.al독립폼.Add(New Object() {자금출납부, ""})
             자금출납부.F자금출납부()
+            NY = 0
             ' Columns are remapped to fit the 12-column sheet. Source columns 2, 3 and 4 become 2,
             ' 4 and 6, each spanning two cells; 5 to 7 become 8 to 10; 8 becomes 11. Columns 0 and
             ' 1, and any above 8, keep their own index through Case Else.
