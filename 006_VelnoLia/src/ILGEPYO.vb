@@ -101,7 +101,8 @@ Public Class ILGEPYO
 
         p = New frmPRINT
         ' The new window is registered in config.al독립폼 together with an empty string.
-        config.al독립폼.Add(New Object() {p, ""})
+        Dim 등록폼 As Object() = New Object() {p, ""}
+        config.al독립폼.Add(등록폼)
 
         ' Each triple gives a report column its heading, number picture and layout spec. p.pos
         ' later finds columns by these headings, so renaming a heading breaks every cell write
@@ -182,7 +183,7 @@ Public Class ILGEPYO
         eg = New ArrayList
         Dim dt As New DataTable
 
-        ' Fill appends to the same dt on each pass, so dt collects the rows from every year. Each
+        ' dt is cleared before each Fill, so it holds the rows of the date range once. Each
         ' pass tags its rows with cYY(i) as 년도.
         For i = StartYear To EndYear
             STRSQL = ",'" & cYY(i) & "' as 년도,채좌 FROM 계정001 WHERE "
@@ -192,12 +193,14 @@ Public Class ILGEPYO
 
             Try
                 Dset = New OleDb.OleDbDataAdapter(STRSQL, CONN)
+                dt.Clear()
                 Dset.Fill(dt)
 
             Catch exp As Exception
                 ' On any failure the handler closes the connection, restores the cursor, shows the
                 ' message and returns. No report is shown.
                 CONN.Close() : Cursor = Cursors.Arrow
+                config.al독립폼.Remove(등록폼) : p.Dispose()
                 MsgBox(exp.Message)
                 Exit Sub
             End Try
@@ -366,7 +369,9 @@ Public Class ILGEPYO
                     A(ROWS, 4) = A(ROWS, 4) + 입금
                 End If
                 If ROWS = 10 Then
-                    MsgBox("대체발행계정입니다. " & STR1 & "-" & STRZERO(전표번호, 3) & " " & 계정 & " " & Str(입금))
+                    Cursor = Cursors.Arrow
+                    MsgBox("대체발행계정입니다. " & STR1 & "-" & STRZERO(코드, 3) & " " & 적요 & " " & Str(입금))
+                    config.al독립폼.Remove(등록폼) : p.Dispose()
                     Exit Sub
                 End If
 
@@ -398,7 +403,9 @@ Public Class ILGEPYO
                     A(ROWS, 3) = A(ROWS, 3) + 입금
                 End If
                 If ROWS = 10 Then
-                    MsgBox("대체발행계정입니다. " & STR1 & "-" & STRZERO(전표번호, 3) & " " & 계정 & " " & Str(입금))
+                    Cursor = Cursors.Arrow
+                    MsgBox("대체발행계정입니다. " & STR1 & "-" & STRZERO(코드, 3) & " " & 적요 & " " & Str(입금))
+                    config.al독립폼.Remove(등록폼) : p.Dispose()
                     Exit Sub
                 End If
 
@@ -450,14 +457,14 @@ Public Class ILGEPYO
                 Else
                     If svFJEJO = 1 Then
                         If 채좌 = 1 Then
-                            A(175, 3) = A(175, 3) + 입금
+                            A(175, 3) = A(175, 3) + 입금 * -1
                         Else
-                            A(172, 3) = A(172, 3) + 입금
+                            A(172, 3) = A(172, 3) + 입금 * -1
                         End If
                     Else
                         A(172, 3) = A(172, 3) + 입금 * -1
                     End If
-                    A(138, 3) = A(138, 3) + 출금
+                    A(138, 3) = A(138, 3) + 출금 * -1
                 End If
 
             ElseIf 상대계정 = 3 Or 상대계정 = 24 Then
@@ -617,7 +624,7 @@ Public Class ILGEPYO
                 p.fpS.Cells(xROW, p.pos("계정과목", True)).Text = GURSTR_Int2(i, 6, 16).Trim()
                 p.fpS.Cells(xROW, p.pos("대변", True)).Text = TRG(A(i, 4), xxPICGUM)
                 p.fpS.Cells(xROW, p.pos("대수", True)).Text = TRG(A(i, 5), xxPICGUM)
-                p.fpS.Cells(xROW, p.pos("회사명", True)).Text = TRG(A(i, 6), xxPICGUM)
+                p.fpS.Cells(xROW, p.fpS.ColumnCount - 1).Text = TRG(A(i, 6), xxPICGUM)
 
 
                 매출금액 = 매출금액 + A(i, 3)
@@ -642,7 +649,7 @@ Public Class ILGEPYO
         p.fpS.Cells(xROW, p.pos("계정과목", True)).Text = "合\  計"
         p.fpS.Cells(xROW, p.pos("대변", True)).Text = TRG(면세금액, xxPICGUM)
         p.fpS.Cells(xROW, p.pos("대수", True)).Text = TRG(영세금액, xxPICGUM)
-        p.fpS.Cells(xROW, p.pos("회사명", True)).Text = TRG(영세금액 + 면세금액, xxPICGUM)
+        p.fpS.Cells(xROW, p.fpS.ColumnCount - 1).Text = TRG(영세금액 + 면세금액, xxPICGUM)
 
         ' Recomputed as E월잔액 + 면세금액 - 매출금액. Example: 1000 + 300 - 200 gives 1100.
         D월잔액 = E월잔액 + 면세금액 - 매출금액
@@ -655,7 +662,7 @@ Public Class ILGEPYO
         p.fpS.Cells(xROW, p.pos("차변", True)).Text = TRG(D월잔액, xxPICGUM)
         p.fpS.Cells(xROW, p.pos("계정과목", True)).Text = "前月繰越"
         p.fpS.Cells(xROW, p.pos("대변", True)).Text = TRG(E월잔액, xxPICGUM)
-        p.fpS.Cells(xROW, p.pos("회사명", True)).Text = TRG(E월잔액, xxPICGUM)
+        p.fpS.Cells(xROW, p.fpS.ColumnCount - 1).Text = TRG(E월잔액, xxPICGUM)
 
 
         ' Final row adds the carried-forward amounts: D월잔액 on the 차변 side and E월잔액 on the 대변 side.
@@ -669,7 +676,7 @@ Public Class ILGEPYO
         p.fpS.Cells(xROW, p.pos("계정과목", True)).Text = "合\  計"
         p.fpS.Cells(xROW, p.pos("대변", True)).Text = TRG(E월잔액 + 면세금액, xxPICGUM)
         p.fpS.Cells(xROW, p.pos("대수", True)).Text = TRG(영세금액, xxPICGUM)
-        p.fpS.Cells(xROW, p.pos("회사명", True)).Text = TRG(E월잔액 + 영세금액 + 면세금액, xxPICGUM)
+        p.fpS.Cells(xROW, p.fpS.ColumnCount - 1).Text = TRG(E월잔액 + 영세금액 + 면세금액, xxPICGUM)
 
         Cursor = Cursors.Arrow
 
