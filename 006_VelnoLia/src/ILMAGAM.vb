@@ -229,6 +229,11 @@ Public Class ILMAGAM
     Dim bChanged As Boolean '이 변수를 통해 필요한 경우 한번만 초기화 시킴
 
     ''' <summary>
+    ''' Set when saving 월계 in F거래처잔액이월변환 throws, so ILMAGANG does not report completion.
+    ''' </summary>
+    Dim b월계저장실패 As Boolean
+
+    ''' <summary>
     ''' Worker running ILMAGANG; the cancel button aborts it.
     ''' </summary>
     Dim thSTOCK As Thread
@@ -298,7 +303,7 @@ Public Class ILMAGAM
     ''' A forced close starts without a click as soon as the form is shown.
     ''' </summary>
     Private Sub ILMAGAM_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        If is강제총결산 Then
+        If is강제총결산 AndAlso (thSTOCK Is Nothing OrElse Not thSTOCK.IsAlive) Then
             Call F장부마감()
         End If
     End Sub
@@ -377,15 +382,15 @@ Public Class ILMAGAM
             MDate2 = util.ENDDAY(MDATESU & "01")
 
             ' The ? markers are positional in OLE DB, so the parameters must be added as li년월,
-            ' lower bound, upper bound; the lower bound is inclusive and the upper is exclusive.
+            ' lower bound, upper bound; both bounds are inclusive.
             strQUERY = "SELECT * FROM 판매 INNER JOIN 전표장부 ON 판매.판매코드=전표장부.일자과거전표번호 " & _
                         "WHERE left(판매.작성일,2)=? " & _
-                        "AND ( (판매.판매일 >= ? AND 판매.판매일 < ?) )"
+                        "AND ( (판매.판매일 >= ? AND 판매.판매일 <= ?) )"
             s조회1 = MDAY1
             s조회2 = MDAY2
         Else
-            ' For an on-screen close the query bounds are the month strings MDATEPR and MDATESU,
-            ' and MDAY1/MDAY2 are the first days of those months.
+            ' For an on-screen close the query runs from the month string MDATEPR through day 31 of
+            ' MDATESU, and MDAY1/MDAY2 are the first days of MDATEPR and MDATESU.
             li년월 = util.drLEFT(MDATEPR, 2)
 
             MDate1 = MDATEPR & "01"
@@ -396,9 +401,9 @@ Public Class ILMAGAM
 
             strQUERY = "SELECT * FROM 판매 INNER JOIN 전표장부 ON 판매.판매코드=전표장부.일자과거전표번호 " & _
                         "WHERE left(판매.작성일,2)=? " & _
-                        "AND ( (판매.판매일 >= ? AND 판매.판매일 < ?) )"
+                        "AND ( (판매.판매일 >= ? AND 판매.판매일 <= ?) )"
             s조회1 = MDATEPR
-            s조회2 = MDATESU
+            s조회2 = MDATESU & "-31"
         End If
 
 
@@ -408,6 +413,7 @@ Public Class ILMAGAM
         ' One connection stays open for the whole run; the adapters, CDatePrice and cmdUpdate all
         ' share it until it is closed at the end.
         ParamConn.Open()
+        Try
 
         ' NO_IYARR here still holds what a caller or an earlier ILMAGAMF call left, because
         ' ILMAGAMF recomputes it per day only later.
@@ -486,19 +492,27 @@ Public Class ILMAGAM
 
         ' Carries balances forward from the first processed day and saves dv월계; cmdUpdate is
         ' reused for that step's SQL.
+        b월계저장실패 = False
         If aDateStat.Length > 0 Then Call F거래처잔액이월변환(ParamConn, cmdUpdate, aDateStat(0), is고속_전표용)
 
-        ParamConn.Close()
+        Finally
+            ParamConn.Close()
+        End Try
 
         Me.Cursor = Cursors.Arrow
 
         Enable변환(False)
 
-        ' A forced close reports success through DialogResult OK and closes itself.
+        ' A forced close reports success through DialogResult OK, or Cancel when 월계 was not saved,
+        ' and closes itself.
         If is강제총결산 Then
-            Me.DialogResult = DialogResult.OK
+            If b월계저장실패 Then
+                Me.DialogResult = DialogResult.Cancel
+            Else
+                Me.DialogResult = DialogResult.OK
+            End If
             Me.Close()
-        Else
+        ElseIf Not b월계저장실패 Then
             MsgBox("장부마감 완료", MsgBoxStyle.Information, "장부마감")
         End If
 
@@ -995,11 +1009,11 @@ Public Class ILMAGAM
                 With dv월계(i)
                     M금월매출누계 = M금월매출누계 + .Item("금월매출")
                     M금월매입누계 = M금월매입누계 + .Item("금월매입")
-                    ' M금월이익누계 is the sum of the two stored net totals, and 금월경상손익 is added twice
-                    ' per row as written.
+                    ' M금월이익누계 is the sum of the two stored net totals, and 금월경상손익 is added once
+                    ' per row.
                     M금월이익누계 = M금월이익누계 + (.Item("금월판매수입판매") + .Item("금월반품"))
                     M금월경비누계 = M금월경비누계 + (.Item("금월불입출금") + .Item("금월경비"))
-                    M금월경상손익누계 = M금월경상손익누계 + (.Item("금월경상손익") + .Item("금월경상손익"))
+                    M금월경상손익누계 = M금월경상손익누계 + .Item("금월경상손익")
                 End With
             Next
             ' The filter must be cleared, because Find on the next day searches only the rows
@@ -1061,10 +1075,12 @@ Public Class ILMAGAM
 
             Next
 
-            ' Save errors are swallowed here, so a failed save is not reported to the user.
+            ' A failed save is reported to the user and marks the close as not completed.
             Try
                 j = ap월계.Update(ds, "월계")
             Catch e As Exception
+                b월계저장실패 = True
+                MsgBox(e.Message, MsgBoxStyle.Critical, "장부마감")
             End Try
 
         Else
@@ -1075,6 +1091,8 @@ Public Class ILMAGAM
             Try
                 j = ap월계.Update(ds, "월계")
             Catch e As Exception
+                b월계저장실패 = True
+                MsgBox(e.Message, MsgBoxStyle.Critical, "장부마감")
             End Try
 
             '전표내역이 있는 바로 다음 결산자료부터 총금액을 재계산한다.
