@@ -153,7 +153,7 @@ Partial Public Class ILMAIN
 		' restores the row and stops.
 		If isACC(mSu) And Not isACC(m계정) Then
 			If mOSu <> 0 Or mC2 <> 0 Then
-				If True Or MsgBox(VBECryptedString.StringTable.Decrypt(1855702), MsgBoxStyle.YesNo,
+				If True OrElse MsgBox(VBECryptedString.StringTable.Decrypt(1855702), MsgBoxStyle.YesNo,
 					   VBECryptedString.StringTable.Decrypt(1855736)) = MsgBoxResult.No Then
 					If MsgBox(VBECryptedString.StringTable.Decrypt(1855754), MsgBoxStyle.YesNo,
 						   VBECryptedString.StringTable.Decrypt(1855788)) = MsgBoxResult.No Then
@@ -170,7 +170,7 @@ Partial Public Class ILMAIN
 			' The reverse move, from an isACC m계정 to a non-isACC category, asks in the same way
 			' when either amount is nonzero.
 			If mOSu <> 0 Or mC2 <> 0 Then
-				If True Or MsgBox(VBECryptedString.StringTable.Decrypt(1855826), MsgBoxStyle.YesNo,
+				If True OrElse MsgBox(VBECryptedString.StringTable.Decrypt(1855826), MsgBoxStyle.YesNo,
 					   VBECryptedString.StringTable.Decrypt(1855860)) = MsgBoxResult.No Then
 					If MsgBox(VBECryptedString.StringTable.Decrypt(1855878), MsgBoxStyle.YesNo,
 						   VBECryptedString.StringTable.Decrypt(1855912)) = MsgBoxResult.No Then
@@ -214,9 +214,12 @@ Partial Public Class ILMAIN
 
 			' The connection lives only for the wno call, and wno receives it already open.
 			Dim cn As New OleDbConnection(config.ConnStr)
-			cn.Open()
-			wno(cn, mR2, mR2, False)
-			cn.Close()
+			Try
+				cn.Open()
+				wno(cn, mR2, mR2, False)
+			Finally
+				cn.Close()
+			End Try
 
 			wpp(mR2, True)
 		End If
@@ -282,10 +285,10 @@ Partial Public Class ILMAIN
 		If VBECryptedString.StringTable.Check(9872) Then Exit Sub
 		Dim mR2, mV, mC2 As Integer, mChk1 As Boolean
 		mR2 = woe(fpS.ActiveRowIndex)
+		If mR2 < 0 Then Exit Sub
 		mC2 = fpS.ActiveColumnIndex  'col
 		mV = fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1856218), True, True)).Value
 		mChk1 = BooIF(drMOD(fpS.ActiveRowIndex, 2) = 0, True, False)
-		If mR2 < 0 Then Exit Sub
 		wnu(mR2, mC2, mChk1, False)
 	End Sub
 
