@@ -172,7 +172,7 @@ Partial Public Class ILMAIN
         Dim nLine As Integer
         For nLine = wof() - 1 To 0 Step -1
             If wqk(nLine) Then
-                If nLine = wof() Then wnm(Me.wml, True)
+                If nLine = wof() - 1 Then wnm(Me.wml, True)
                 Return nLine
             End If
         Next
@@ -240,8 +240,11 @@ Partial Public Class ILMAIN
 
                 Dim Conn As New OleDb.OleDbConnection(config.ConnStr)
                 Conn.Open()
-                wno(Conn, nLine, nLine, False)
-                Conn.Close()
+                Try
+                    wno(Conn, nLine, nLine, False)
+                Finally
+                    Conn.Close()
+                End Try
 
                 woi(nLine)
             End If
