@@ -463,15 +463,15 @@ Partial Public Class ILMAIN
         ' of loading.
         mJunNo = 0
         '거래처
-        If mCust = 0 Then bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True : Me.Cursor = Cursors.Arrow : Exit Sub
+        If mCust = 0 Then xCN.Close() : bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True : Me.Cursor = Cursors.Arrow : Exit Sub
       Case 2
         '전표번호
-        If mJunNo = 0 Then wos(xCN) : Me.Cursor = Cursors.Arrow : Exit Sub
+        If mJunNo = 0 Then wos(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
       Case 3
         '거래명세표
-        If wpa(xCN) = False Then wos(xCN) : Me.Cursor = Cursors.Arrow : Exit Sub
+        If wpa(xCN) = False Then wos(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
     End Select
-    If wot(xCN) = False Then Me.Cursor = Cursors.Arrow : Exit Sub
+    If wot(xCN) = False Then xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
     wpo(xCN, "")
     wnj(xCN, True)
     xCN.Close()
