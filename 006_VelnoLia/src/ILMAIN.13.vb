@@ -11,8 +11,8 @@ Partial Public Class ILMAIN
     ''' <summary>
     ''' Reads the voucher rows for mDate and mJunNo and returns True at the first row whose 종류 is in
     ''' the list. In the fourth input mode it also requires a positive 거래처, loads the name and
-    ''' freight fields, and locks the customer controls. It returns False when no row matches, or
-    ''' when that mode finds no customer.
+    ''' freight fields, and locks the customer controls. It returns False when the query fails, when
+    ''' no row matches, or when that mode finds no customer.
     ''' </summary>
     Private Function wpa(ByVal DB As OleDbConnection) As Boolean
 
@@ -30,6 +30,8 @@ Partial Public Class ILMAIN
             wmr = wmq.ExecuteReader()
         Catch A
             MsgBox(A.Message)
+            Cursor = Cursors.Arrow
+            Return False
         End Try
         While wmr.Read
             Dim ChkJongryu() As Integer = {1, 2, 3, 4, 5, 6, 8, 9, 11, 12, 14, 13, 23, 15, 16, 17, 18, 19, 20, 21, 22, 23, 26, 28, 31}
@@ -38,6 +40,7 @@ Partial Public Class ILMAIN
                 ' Every path inside this branch returns, so the reader is closed here before the
                 ' customer lookups run.
                 wmr.Close()
+                Cursor = Cursors.Arrow
                 If cb입력구분.SelectedIndex = 3 Then
                     If mCust > 0 Then
                         mCustName = GuraeRead(gurae_fld.구분명, mCust, False, False)
