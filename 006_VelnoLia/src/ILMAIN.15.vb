@@ -131,7 +131,7 @@ Partial Public Class ILMAIN
 
                 fpS.Cells(L1(a), f.pos("BOXP수량", True, True)).Text = 0 'L2 제거
                 fpS.Cells(L1(a), f.pos("박스입수량", True, True)).Value = 0
-                fpS.Cells(L1(a), f.pos("박스수량", True, True)).Text = ""
+                fpS.Cells(L2(a), f2.pos("박스수량", True, True)).Text = ""
                 ' For a positive c, the account code cell gets the whole part of c through BISTR
                 ' and prtASPACE; CInt rounds a Decimal half to even, so 12.5 gives 12. For zero or
                 ' negative c the cell keeps its old text.
