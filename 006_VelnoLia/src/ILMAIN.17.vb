@@ -118,7 +118,7 @@ Partial Public Class ILMAIN
                 fpS.Cells(L1(r), f.pos(Col1.구좌1, True, True)).Value = tjms
                 fpS.Cells(L2(r), f2.pos(Col2.지출금액, True, True)).Locked = True
             Else
-                fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text = CStr(126)
+                fpS.Cells(L1(r), f.pos(Col1.구좌1, True, True)).Value = 16
                 fpS.Cells(L2(r), f2.pos(Col2.지출금액, True, True)).Locked = False
             End If
         End If
