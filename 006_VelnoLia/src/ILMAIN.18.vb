@@ -87,8 +87,8 @@ Partial Public Class ILMAIN
         ' after this call.
         make금액부가세(irmGB, reoXja, qty, dan, gong, vat, dt, 단위, True, False, True, 0, False)
 
-        fpS.Cells(L2(r), f2.pos("단가", True, True)).Text = TRA(qty, config.xxPICEA)
-        fpS.Cells(L2(r), f2.pos("수량", True, True)).Value = dan
+        fpS.Cells(L2(r), f2.pos("수량", True, True)).Text = TRA(qty, config.xxPICEA)
+        fpS.Cells(L2(r), f2.pos("단가", True, True)).Value = dan
         fpS.Cells(L2(r), f2.pos("공급가", True, True)).Text = gong
         fpS.Cells(L2(r), f2.pos("부가세", True, True)).Text = vat
         wpp(r, True)
@@ -174,7 +174,7 @@ Partial Public Class ILMAIN
                 fpS.Cells(L2(r), f2.pos("공급가", True, True)).Text = ""
                 fpS.Cells(L2(r), f2.pos("부가세", True, True)).Text = TRG(gong, config.xxPICGUM, "SaDgHmW")
                 fpS.Cells(L2(r), f2.pos("원부구분", True, True)).Text = ""
-                fpS.SetActiveCell(L2(r), f.pos("ilJrX", True, True))
+                fpS.SetActiveCell(L1(r), f.pos("ilJrX", True, True))
                 fp.EditMode = True
                 Exit Sub
             End If
