@@ -124,6 +124,7 @@ Partial Public Class ILMAIN
         frm.MaximizeBox = False
         frm.ShowDialog()
         wnn(False)
+        frm.Dispose()
     End Sub
 
     Private Sub ctm회계전표전체_Click(a As Object, b As EventArgs) Handles ctm회계전표전체.Click
@@ -143,5 +144,6 @@ Partial Public Class ILMAIN
         frm.MaximizeBox = False
         frm.ShowDialog()
         wnn(False)
+        frm.Dispose()
     End Sub
 End Class
