@@ -192,7 +192,7 @@ Partial Public Class ILMAIN
                 ' The code column is always left blank.
                 fpS거래명세표.Cells(i2, f거래명세표.pos("rCode", True, True)).Text = ""
                 fpS거래명세표.Cells(i2, f거래명세표.pos("rName", True, True)).Text = fpS.Cells(L2(I), f2.pos("SangName", True, True)).Text
-                fpS거래명세표.Cells(i2, f거래명세표.pos("rSize", True, True)).Text = fpS.Cells(L2(I), f.pos("NO1", True, True)).Text
+                fpS거래명세표.Cells(i2, f거래명세표.pos("rSize", True, True)).Text = fpS.Cells(L2(I), f2.pos("NO1", True, True)).Text
 
                 fpS거래명세표.Cells(i2, f거래명세표.pos("rUnit", True, True)).Text = fpS.Cells(L2(I), f2.pos("Dan", True, True)).Text
                 fpS거래명세표.Cells(i2, f거래명세표.pos("rQty", True, True)).Text = fpS.Cells(L2(I), f2.pos("Qty", True, True)).Text
