@@ -34,7 +34,7 @@ Partial Public Class ILMAIN
 
         wmx = New C달력(Fp달력, Fps달력, bt오늘, x가상시계, 20, Color.WhiteSmoke)
 
-        bt오늘.Text = Format(x가상시계, "MM월dd/") + "일-" + YOIL(dt날짜.Value, False)
+        bt오늘.Text = Format(x가상시계, "MM월dd/") + "일-" + YOIL(x가상시계, False)
         dt날짜.Format = DateTimePickerFormat.Custom : dt날짜.CustomFormat = "yyyy/MM/dd"
         ' The earliest selectable date is January 1 of the year taken by drSTR(svSTARTYEAR, 4).
         dt날짜.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "/01/01")
