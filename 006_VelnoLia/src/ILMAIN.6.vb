@@ -111,9 +111,12 @@ Partial Public Class ILMAIN
         ' When wSave is False the rows are only added to the grid and no connection is opened.
         If wSave Then
             wCon = New OleDb.OleDbConnection(ConnStr)
-            wCon.Open()
-            wno(wCon, wPos, -1, False)
-            wCon.Close()
+            Try
+                wCon.Open()
+                wno(wCon, wPos, -1, False)
+            Finally
+                wCon.Close()
+            End Try
         End If
     End Sub
 
