@@ -40,11 +40,12 @@ Partial Public Class ILMAIN
             tp = fpS.Cells(L1(i), f.pos("", True, True)).Value
             w_si = fpS.Cells(L1(i), f.pos("", True, True)).Value
             ' The two readings below are only taken when the stored value is positive; otherwise
-            ' ty1 is forced to 0.
+            ' both are forced to 0.
             If w_si > 0 Then
                 w_pack = fpS.Cells(L1(i), f.pos("", True, True)).Value
                 ty1 = fpS.Cells(L1(i), f.pos("", True, True)).Value
             Else
+                w_pack = 0
                 ty1 = 0
             End If
 
