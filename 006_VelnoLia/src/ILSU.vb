@@ -122,6 +122,15 @@ Partial Public Class Tio전표찾기
                     Return
                 End If
 
+                If fps.Cells(i, fpsCols.pos("계정", True, True)).Text = "受信" Or fps.Cells(i, fpsCols.pos("계정", True, True)).Text = "貸金" Then
+                    MsgBox("마감 후에는 추가할 수 없는 계정입니다.", MsgBoxStyle.OkOnly, Nothing)
+                    Return
+                End If
+                If fps.Cells(i, fpsCols.pos("마감", True, True)).Value = True Then
+                    MsgBox("마감된 전표를 선택하셨습니다.마감이 선택된 전표는 이동이 불가능 합니다." & vbCrLf & "업데이트 하세요.", MsgBoxStyle.OkOnly, Nothing)
+                    Return
+                End If
+
                 ' Only the count of this list is used, to detect that no row was selected.
                 Arr과거ARRAY.Add(mJunNo)
             End If
@@ -174,8 +183,8 @@ Partial Public Class Tio전표찾기
         cmdIL.Parameters.Add("IWBIGO2", OleDbType.VarWChar, 255)
         cmdIL.Parameters.Add("IWUPDATENAME", OleDbType.Integer)
 
-        ' This is the write pass. The account and 마감 checks run here row by row, so rows before a
-        ' rejected row have already been moved when the method returns.
+        ' This is the write pass. The account and 마감 checks also run in the validation pass above,
+        ' so no row is moved when any selected row would be rejected.
         For i = 0 To fps.RowCount - 1
             If (fps.Cells(i, 0).Value = True) AndAlso fps.Rows(i).Visible = True Then
                 junyo = fps.Cells(i, fpsCols.pos("계정", True, True)).Text
