@@ -178,8 +178,10 @@ LABEL1:
 				End If
 				Exit Function
 			Case "원산지"
-				If i원산지 = 0 Or i2 = 0 Then F전표적요_lanlezo = "" : Exit Function
-				F전표적요_lanlezo = SUBS(c적요, i원산지 + 1, i2 - i원산지 - 1)
+				If i원산지 = 0 Then F전표적요_lanlezo = "" : Exit Function
+				Dim i닫기 As Integer = InStr(i원산지, c적요, ")")
+				If i닫기 = 0 Then F전표적요_lanlezo = "" : Exit Function
+				F전표적요_lanlezo = SUBS(c적요, i원산지 + 1, i닫기 - i원산지 - 1)
 				Exit Function
 			Case "주문"
 				If i2 = 0 Then
@@ -216,7 +218,7 @@ LABEL1:
 				adpt.Fill(dt)
 				For v_ = 0 To dt.Rows.Count - 1
 					With dt.Rows(v_)
-						If .Item("CUST") <> "" And (.Item("CUST") + drSTR(.Item("ITEMCODE"), 4) < PDATE & drSTR(PJUNNO, 4)) Then
+						If .Item("ADATE") <> "" And (.Item("ADATE") & drSTR(.Item("ITEMCODE"), 4) < PDATE & drSTR(PJUNNO, 4)) Then
 							If RDATE = "" And ASCAN({1, 3, 22}, .Item("KIND")) > -1 Then RDATE = .Item("ADATE")
 							If MEJA = "" And ASCAN({1, 5, 11, 8, 30, 31}, .Item("KIND")) > -1 Then MEJA = .Item("ADATE")
 						End If
@@ -232,7 +234,9 @@ LABEL1:
 	End Function
 	Function F할인할증률(price전표 As Decimal, 품목단가 As Decimal, itemcode As Integer, is할인률 As Boolean, ParamConn As OleDbConnection) As String
 		'============================================================================================================
-		If ParamConn Is Nothing Then ParamConn = New OleDbConnection(config.ConnStr) : ParamConn.Open()
+		Dim is새연결 As Boolean = ParamConn Is Nothing
+		If is새연결 Then ParamConn = New OleDbConnection(config.ConnStr) : ParamConn.Open()
+		Try
 		'------------------------------------------------------------------------------------------------------------
 		If itemcode > 0 Then
 			If is할인률 Then
@@ -245,6 +249,9 @@ LABEL1:
 		'------------------------------------------------------------------------------------------------------------
 		If is할인률 Then Return TRA((1 - (price전표 / 품목단가)) * 100, "%", "─", 0, 0)
 		Return TRA(((price전표 / 품목단가) - 1) * 100, "%", "─", 0, 0)
+		Finally
+			If is새연결 Then ParamConn.Dispose()
+		End Try
 		'------------------------------------------------------------------------------------------------------------
 	End Function
 	Function IL91ReadFast(ParamConn As OleDbConnection, cDdate As String, cField As String, autokey As Integer) As Object
@@ -867,7 +874,7 @@ LABEL3:
 		'-------------------------------------------------------------------------------
 		vSql = "(" & UNION_ALL_전표(nYear, StartYear, vSql, -1) & ")"
 		vSql = "SELECT DISTINCT TOP 100 PERCENT CODE0,PRICE0 FROM " & vSql & " AS A"
-		vSql = "TRANSFORM MAX(PRICE0) AS PRICE0 SELECT CODE0 FROM (" & vSql & ") AS A" & " GROUP BY CODE0 PIVOT CODE0"
+		vSql = "SELECT CODE0, MAX(PRICE0) AS PRICE0 FROM (" & vSql & ") AS A" & " GROUP BY CODE0"
 		'--------------------------------------------------------------------------------
 		CONN = oDr.Conn : ADPT = New OleDb.OleDbDataAdapter(vSql, CONN) : DT = New DataTable
 		Try
