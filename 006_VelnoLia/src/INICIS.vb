@@ -12,7 +12,7 @@ Partial Public Class INICIS
         ' Declares the euc-kr charset for the page and the form it submits.
         sHTML = sHTML & "<meta http-equiv=""Content-Type"" content=""text/html; charset=euc-kr"">" & vbCrLf
         sHTML = sHTML & "</head>" & vbCrLf
-        sHTML = sHTML & "<body onload=EnterKey();>" & vbCrLf
+        sHTML = sHTML & "<body onload=""document.TO_INICIS.submit();"">" & vbCrLf
         sHTML = sHTML & "<form name=""TO_INICIS"" method=""post"" action=""https://mobile.inicis.com/smart/IFSP008A.asp"">"
         sHTML = sHTML & "<input type=""hidden"" name=""P_INI_PAYMENT"" value=""CARD""/>" & vbCrLf & "<input type=""hidden"" name=""P_MID"" value=""YOUR_MERCHANT_ID""/>"
         ' Order number and amount both come from VatUtil.sv공급자대체, with the field name as the first
