@@ -130,7 +130,7 @@ Public Class ITEMGT2
         iCol = fpS.ActiveColumnIndex
         irow1 = CInt(fpS.Cells(iRow, xlsht.pos("행번호", True, True)).Text - 1)
         '아래 2개는 삭제해서는 안됨
-        gfpSS1SAVEROW(iRow) = 1
+        gfpSS1SAVEROW(fpS.GetModelRowFromViewRow(iRow)) = 1
         gfpSS1SAVE採用 = True
         BT저장.ForeColor = System.Drawing.Color.Red
         If iCol = xlsht.pos("비즈입고", True, True) Or iCol = xlsht.pos("박스입고", True, True) Then
@@ -246,6 +246,7 @@ Public Class ITEMGT2
 
         ' The mtb23 columns line up with the grid columns in order, so the binding places each
         ' value under the spFIELD heading at the same position.
+        mtb23 = New DataTable
         mtb23.Columns.Add(New DataColumn("FMANGER"))
         mtb23.Columns.Add(New DataColumn("FSTRNAME"))
         mtb23.Columns.Add(New DataColumn("FTEL"))
@@ -378,6 +379,7 @@ Public Class ITEMGT2
                     Dim row5 As DataRow = mtb21.NewRow()
 
                     row5("PTYPE") = 1
+                    row5("PYY") = CLng(Val(pYY))
                     row5("PSTORECODE") = istore
                     row5("PITEMCODE") = p품목코드
                     row5("S업체재고입고") = 0
@@ -393,6 +395,7 @@ Public Class ITEMGT2
                     Dim row6 As DataRow = mtb22.NewRow()
 
                     row6("PTYPE") = 2
+                    row6("PYY") = CLng(Val(pYY))
                     row6("PSTORECODE") = istore
                     row6("PITEMCODE") = p품목코드
                     row6("S박스입고") = 0
@@ -483,6 +486,9 @@ Public Class ITEMGT2
                 If mtb23Copy.DefaultView.Count > 0 Then
                     s박스입고 = NullToNum(mtb23Copy.DefaultView(0).Item("S박스입고"))
                     s박스출고 = NullToNum(mtb23Copy.DefaultView(0).Item("S박스출고"))
+                Else
+                    s박스입고 = 0
+                    s박스출고 = 0
                 End If
 
                 If mtb22Copy.DefaultView.Count > 0 Then

@@ -528,6 +528,11 @@ Namespace FarPoint.Win.Spread
 
         ' ---- sort ----
 
+        ' Sorting here moves the model's rows themselves, so a view row is its model row.
+        Public Function GetModelRowFromViewRow(ByVal viewRowIndex As Integer) As Integer
+            Return viewRowIndex
+        End Function
+
         Public Function SortRows(ByVal column As Integer, ByVal ascending As Boolean, ByVal showIndicator As Boolean) As Boolean
             Return SortRows(0, RowCount, New SortInfo() {New SortInfo(column, ascending)})
         End Function
