@@ -38,7 +38,7 @@ Public Class ITEMGT3
     Dim fp유틸 As fp유틸
     Dim fp3유틸 As fp유틸
     '삭제된 항목의 배열
-    Dim al삭제품목 As ArrayList
+    Dim al삭제품목 As ArrayList = New ArrayList
 
     Dim IsSAVE As Boolean
     Dim i다중BOM순번 As Integer
@@ -131,6 +131,7 @@ Public Class ITEMGT3
         SubBOM멀티_불러옴()
         dt_ITSUB_기본 = dt_ITSUB.Copy
         IsCTR_ACT = True
+        cb대분류_SelectedIndexChanged(sender, e)
 
     End Sub
 
@@ -290,7 +291,7 @@ Public Class ITEMGT3
         End If
         If cfgFWORK <> 38 Then
             For i = 0 To fpS.RowCount - 1
-                If fpS.Cells.Get(i, fp유틸.pos("K", True, True)).Text = n품목코드 Then
+                If fpS.Cells.Get(i, fp유틸.pos("품목코드", True, True)).Text = n품목코드 Then
                     If MsgBox(CStr(i + 1) & " 번째에 같은 항목이 있습니다.", MsgBoxStyle.YesNo, "추가하시겠습니까?") = MsgBoxResult.Yes Then
                         Exit For
                     Else
@@ -346,7 +347,7 @@ Public Class ITEMGT3
                 If n구분행 > -1 Then
                     fpS.Cells.Get(i, fp유틸.pos("입출고구분", True, True)).Text = CStr(dt_H1WON.DefaultView.Item(n구분행).Item("ITEMHJGB"))
                 End If
-                fpS.Cells.Get(i, fp유틸.pos("순번", True, True)).Text = CStr(i)
+                fpS.Cells.Get(i, fp유틸.pos("순번", True, True)).Text = CStr(0)
                 fpS.Cells.Get(i, fp유틸.pos("미사용쪽지", True, True)).Text = CStr(0)
                 fpS.Cells.Get(i, fp유틸.pos("삭제", True, True)).Text = ""
 
@@ -388,7 +389,7 @@ Public Class ITEMGT3
         End If
         If cfgFWORK <> 38 Then
             For i = 0 To fpS.RowCount - 1
-                If fpS.Cells.Get(i, fp유틸.pos("K", True, True)).Text = n품목코드 Then
+                If fpS.Cells.Get(i, fp유틸.pos("품목코드", True, True)).Text = n품목코드 Then
                     If MsgBox(CStr(i + 1) & " 번째에 같은 항목이 있습니다.", MsgBoxStyle.YesNo, "추가하시겠습니까?") = MsgBoxResult.Yes Then
                         Exit For
                     Else
@@ -450,7 +451,7 @@ Public Class ITEMGT3
                 If n구분행 > -1 Then
                     fpS.Cells.Get(행번호, fp유틸.pos("입출고구분", True, True)).Text = CStr(dt_H1WON.DefaultView.Item(n구분행).Item("ITEMHJGB"))
                 End If
-                fpS.Cells.Get(행번호, fp유틸.pos("순번", True, True)).Text = CStr(행번호)
+                fpS.Cells.Get(행번호, fp유틸.pos("순번", True, True)).Text = CStr(0)
                 fpS.Cells.Get(행번호, fp유틸.pos("미사용쪽지", True, True)).Text = CStr(0)
                 fpS.Cells.Get(행번호, fp유틸.pos("삭제", True, True)).Text = ""
                 fpS.SetActiveCell(행번호, 0)
@@ -644,7 +645,7 @@ Public Class ITEMGT3
         If ck전체검색.Checked = True Then
             c_전체검색 = "select * from ( " & c_Command & " ) ITSUB2 order by PLSEQ ASC"
         Else
-            c_Command = c_Command & " and  PL =" & CStr(n대분류코드)
+            c_Command = c_Command & StrIF(c검색문자 <> "", " and ", " where ") & " PL =" & CStr(n대분류코드)
             c_전체검색 = "select * from ( " & c_Command & " ) ITSUB2 order by PLSEQ ASC"
         End If
 
@@ -736,7 +737,8 @@ Public Class ITEMGT3
         If IsSAVE = False Then Exit Sub
 
 
-        Dim i, n순번, n조회, i입고가 As Integer
+        Dim i, n순번, n조회 As Integer
+        Dim i입고가 As Decimal
         Dim n소요량 As Decimal
 
         Dim c입출고구분 As String
@@ -769,6 +771,7 @@ Public Class ITEMGT3
 
 
         Conn.Open()
+        Try
 
         cmdITSUB = Conn.CreateCommand
         '	1. 삭제된 항목을 삭제 해준다.(순번)로 찾아서 
@@ -780,7 +783,7 @@ Public Class ITEMGT3
             With fpS
                 n순번 = .Cells.Get(i, fp유틸.pos("순번", True, True)).Text
                 n조회 = .Cells.Get(i, fp유틸.pos("조회", True, True)).Text
-                i입고가 = .Cells.Get(i, fp유틸.pos("입고가", True, True)).Text
+                i입고가 = drVAL(.Cells.Get(i, fp유틸.pos("입고가", True, True)).Text, True)
                 n소요량 = drVAL(.Cells.Get(i, fp유틸.pos("소요량", True, True)).Text, True)
                 c입출고구분 = .Cells.Get(i, fp유틸.pos("입출고구분", True, True)).Text
 
@@ -804,7 +807,9 @@ Public Class ITEMGT3
                 End If
             End With
         Next
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
         If ck입고가저장.Checked Then
             If cfgFWORK <> 38 Then
@@ -1021,8 +1026,8 @@ Public Class ITEMGT3
                             fpS.Cells.Get(i, fp유틸.pos("입출고구분", True, True)).Text = CStr(dt_H1WON.DefaultView.Item(i구분).Item("ITEMHJGB"))
                         End If
                         fpS.Cells.Get(i, fp유틸.pos("소요량", True, True)).Text = TRA(.Item("소요량"), xxPIC부품, "", -1, -1)
-                        fpS.Cells.Get(i, fp유틸.pos("순번", True, True)).Text = CStr(.Item("순번"))
-                        fpS.Cells.Get(i, fp유틸.pos("미사용쪽지", True, True)).Text = CStr(.Item("미사용"))
+                        fpS.Cells.Get(i, fp유틸.pos("순번", True, True)).Text = CStr(NullToNum(.Item("순번")))
+                        fpS.Cells.Get(i, fp유틸.pos("미사용쪽지", True, True)).Text = NullToStr(.Item("미사용"))
                         fpS.Cells.Get(i, fp유틸.pos("조회", True, True)).Text = CStr(NullToNum(.Item("조회")))
                         fpS.Cells.Get(i, fp유틸.pos("수동입력", True, True)).Text = ""       '수동입력
                     End If
@@ -1144,7 +1149,7 @@ Public Class ITEMGT3
                             fpS.Cells.Get(i, fp유틸.pos("입출고구분", True, True)).Text = CStr(dt_H1WON.DefaultView.Item(i구분).Item("ITEMHJGB"))
                         End If
                         fpS.Cells.Get(i, fp유틸.pos("소요량", True, True)).Text = TRA(.Item("소요량"), xxPIC부품, "", -1, -1)
-                        fpS.Cells.Get(i, fp유틸.pos("순번", True, True)).Text = CStr(.Item("순번"))
+                        fpS.Cells.Get(i, fp유틸.pos("순번", True, True)).Text = CStr(NullToNum(.Item("순번")))
                         fpS.Cells.Get(i, fp유틸.pos("미사용쪽지", True, True)).Text = CStr(0)
                         fpS.Cells.Get(i, fp유틸.pos("조회", True, True)).Text = CStr(NullToNum(.Item("조회")))
                         fpS.Cells.Get(i, fp유틸.pos("수동입력", True, True)).Text = ""       '수동입력
