@@ -451,7 +451,7 @@ Partial Class ITEMJEGO
         Me.bt인쇄.Name = "bt인쇄"
         Me.bt인쇄.Size = New System.Drawing.Size(120, 40)
         Me.bt인쇄.TabIndex = 109
-        Me.bt인쇄.Text = "인쇄(&Q)"
+        Me.bt인쇄.Text = "인쇄(&P)"
         '
         'lbTIME
         '
