@@ -39,13 +39,13 @@ Public Class ITEMJEGO
 
     Private Sub ITEMJEGO_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim buf As String = ""
-        buf &= StrIF(ck소계.Checked, "소계", "")
-        buf &= StrIF(ck재고없는품목출력.Checked, "재고없는품목출력", "")
-        buf &= StrIF(ck이름없는.Checked, "이름없는품목", "")
-        buf &= StrIF(ck제외.Checked, "제외품목제외", "")
-        buf &= StrIF(ck099자유품목제외.Checked, "099자유품목제외", "")
+        buf &= StrIF(ck소계.Checked, "소", "-")
+        buf &= StrIF(ck재고없는품목출력.Checked, "재", "-")
+        buf &= StrIF(ck이름없는.Checked, "이", "-")
+        buf &= StrIF(ck제외.Checked, "제", "-")
+        buf &= StrIF(ck099자유품목제외.Checked, "0", "-")
         buf &= STRZERO(cb품목정렬.SelectedIndex, 2)
-        buf &= StrIF(ck재고일자적용.Checked, "재고일자적용", "")
+        buf &= StrIF(ck재고일자적용.Checked, "재", "-")
         If InvJegoSAVED <> buf Then cfg(InvJegoKEY, buf)
         If t1 IsNot Nothing Then t1.Abort()
     End Sub
@@ -209,8 +209,6 @@ Public Class ITEMJEGO
             FIELD(Par, 4) = JEGO_ARR(BanObj, 4)
             FIELD(Par, 5) = JEGO_ARR(BanObj, 5)
         Next
-        frmPR = New frmPRINT()
-        al독립폼.Add(New Object() {frmPR, ""})
         ReDim frmPR.spFIELD(NewPmax - 1, 4)
         For Par = 1 To NewPmax
             frmPR.spFIELD(Par - 1, 0) = FIELD(Par, 1)
@@ -233,6 +231,7 @@ Public Class ITEMJEGO
         Dim da As OleDbDataAdapter
         Dim CN, A재고기준일자 As String
         Dim CONN As OleDbConnection : CONN = New OleDbConnection(ConnStr) : CONN.Open()
+        Try
 
         CN = "" & 테이블명 & "" & 조건
         da = New OleDbDataAdapter(CN, CONN)
@@ -271,7 +270,7 @@ Public Class ITEMJEGO
             Dim BoxClass As New C박스재고(BOX_TABLE, JIJEOM_REMAIN, JIGARR)
             If ck재고일자적용.Checked Then BoxClass.ddate조건 = DTOC(dt재고일자.Value, False, 0)
             BoxClass.new이월재고호출(CONN) : BoxClass.new재고전표처리(CONN)
-            BOX_TABLE.DefaultView.Sort = "품목,매장"
+            BOX_TABLE.DefaultView.Sort = "품목"
         End If
 
         Dim 특별할인적용 As Boolean = False
@@ -283,7 +282,7 @@ Public Class ITEMJEGO
         Dim brtemp, strrow, jcell, R비고 As String
         Dim 단가목록() As Decimal
         Dim 소계라인카운터 As Integer = -1
-        If JIJEOM_REMAIN = 2 Or JIJEOM_REMAIN = 3 Then jijeom_TABLE1.DefaultView.Sort = "품목, 매장"
+        If JIJEOM_REMAIN = 2 Or JIJEOM_REMAIN = 3 Then jijeom_TABLE1.DefaultView.Sort = "품목"
         For No = 0 To table.Rows.Count - 1
             gProgress += 1 : drv = dv(No) : ITEM = drv("ITEM")
             jqty = 0 : jqty4 = 0 : jqty3 = 0 : 현재고 = 0 : TotSaleBal = 0 : jqty1 = 0 : jqty2 = 0
@@ -299,7 +298,7 @@ Public Class ITEMJEGO
                     For jp = cnt To dv지점.Count - 1
                         If dv지점(jp).Item("품목") <> ITEM Then Exit For
                         If Array.IndexOf(JIGARR, dv지점(jp).Item("매장")) > -1 Then
-                            jqty1 += NullToNum(dv지점(jp).Item("도착수량")) : jqty += NullToNum(dv지점(jp).Item("판매수량")) : 현재고 += NullToNum(dv지점(jp).Item("지점재고")) : TotSaleBal += NullToNum(dv지점(jp).Item(""))
+                            jqty += NullToNum(dv지점(jp).Item("재고")) : jqty1 += NullToNum(dv지점(jp).Item("도착수량")) : jqty2 += NullToNum(dv지점(jp).Item("판매수량")) : 현재고 += NullToNum(dv지점(jp).Item("지점재고")) : TotSaleBal += NullToNum(dv지점(jp).Item(""))
                         End If
                     Next
                 End If
@@ -453,8 +452,8 @@ Public Class ITEMJEGO
                             str = SUBS(R비고, 721, 40)
                         ElseIf strrow = "도착금액총금액" Then
                         Else
-                            MsgBox("", FIELD(Par, 2))
-                            End
+                            MsgBox(FIELD(Par, 2))
+                            Me.Cursor = Cursors.Arrow : TimerEnable(False) : Exit Sub
                         End If
                     End If
                     If FIELD(Par, 4) = "" Then
@@ -533,6 +532,9 @@ Public Class ITEMJEGO
             End If
         Next
         w출력완료 = True
+        Finally
+            CONN.Close()
+        End Try
     End Sub
 
     Private Sub ITEMJEGO_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
