@@ -14,8 +14,8 @@ Partial Public Class ITEMLISTpr
     ''' </summary>
     Private Sub ykd()
 
-        ' These hold stock, book and available quantities divided by 소요량. They are assigned only
-        ' for items whose 소요량 is positive and feed the 재고박스, 장부박스 and 가용박스 columns.
+        ' These hold stock, book and available quantities divided by 소요량. They are reset for each
+        ' item, set only when its 소요량 is positive, and feed the 재고박스, 장부박스 and 가용박스 columns.
         Dim xdrOCS As Decimal, xdocr As Decimal, xdocc As Decimal
         ' nu marks that a column case has already written its cell text itself, so the generic
         ' write after the Select is skipped; it is set back to False straight after that check.
@@ -176,10 +176,11 @@ Partial Public Class ITEMLISTpr
         ' before reading it.
         Dim I바코드번호 As New ITEM_CODE4
 
-        ' This one connection serves every query and every per-item ItemUT call below. Each error
-        ' exit closes it, and the normal path closes it after the item loop.
+        ' This one connection serves every query and every per-item ItemUT call below. The Finally
+        ' closes it on every exit; the normal path already closes it after the item loop.
         Dim xconn As New OleDb.OleDbConnection(config.ConnStr), xadpt As OleDb.OleDbDataAdapter
         xconn.Open()
+        Try
         Dim xitemdbdt As New DataTable
         ' The movement-history table is loaded only for the 사이닉스 database and only when a 매출P
         ' column exists. It is sorted by itemid so that Find works later. Otherwise xitemdbdt
@@ -192,7 +193,6 @@ Partial Public Class ITEMLISTpr
                     xadpt.Fill(xitemdbdt)
                     xitemdbdt.DefaultView.Sort = "itemid asc"
                 Catch ex As Exception
-                    xconn.Close()
                     F버튼설정(False)
                     MsgBox(ex.Message & vbCrLf & "query = " & xsql, MsgBoxStyle.Critical, "(F출력_매입매출)외판상품 데이터 Query오류")
                     Exit Sub
@@ -216,7 +216,6 @@ Partial Public Class ITEMLISTpr
         Try
             xadpt.Fill(itemdata)
         Catch ex As Exception
-            xconn.Close()
             F버튼설정(False)
             MsgBox(ex.Message & vbCrLf & "query = " & xsql, MsgBoxStyle.Critical, "(F출력_재고보고서)상품정보 데이터 Query오류")
             Exit Sub
@@ -285,7 +284,7 @@ Partial Public Class ITEMLISTpr
             yiy.DefaultView.Sort = "바코드"
         End If
         ' Supplier prices (발가, 매입p1) and a second head-office stock set (yja through yiz) are
-        ' loaded only when a 매출P or 발주P column exists. The 매출단위 case looks up both by box입수량.
+        ' loaded only when a 매출P or 발주P column exists. The 매출단위 case looks up both by itemid.
         If yjn.pos("매출P", False) > -1 Or yjn.pos("발주P", False) > -1 Then
             xsql = "select itemid, 매출p1 as 발가, 발주p as 매입p1 from 거래처물품 where greaterthan(전표번호,0) order by itemid desc"
             yjb = New DataTable
@@ -489,7 +488,7 @@ Partial Public Class ITEMLISTpr
                 If xbigyo Then
                     i_s += 1
                     If cb품목정렬.SelectedIndex + 1 = 12 And config.cfgFWORK = 38 Then
-                        xitemaddr = util.SUBS(util.NullToStr(.Item("substr(비고1,721,40)")), 721, 40)
+                        xitemaddr = util.SUBS(util.NullToStr(.Item("비고1")), 721, 40)
                     Else
                         xitemaddr = util.NullToStr(.Item(xFLDCHR))
                     End If
@@ -498,8 +497,8 @@ Partial Public Class ITEMLISTpr
                     yjn.fpS.Cells(i_s, yjn.pos("번호_명칭", True)).Text = util.StrIF(tb소계.Text <= 0, xitemaddr, util.drLEFT(xitemaddr, CInt(tb소계.Text)))
 
                     yjn.fpS.Cells(i_s, yjn.pos("공란P", True)).Value = 0
-                    ' 본사입출고 is the product of head-office in and out quantities.
-                    xjigggse = X본사입고재고 * X본사출고재고
+                    ' 본사입출고 is head-office in quantity minus out quantity.
+                    xjigggse = X본사입고재고 - X본사출고재고
                     ' Available stock is book minus stock, floored at zero; book 10 with stock 12
                     ' gives -2, shown as 0.
                     xjigjuse = xjison - xsaleprc        '장부재고(가용재고)
@@ -519,6 +518,7 @@ Partial Public Class ITEMLISTpr
                     End If
 
                     xE8n = ""
+                    xdrOCS = 0 : xdocr = 0 : xdocc = 0
                     ' Box figures and the Ea2Box text are computed only when 소요량 is positive, so
                     ' no division by zero happens here.
                     If .Item("소요량") > 0 Then
@@ -550,6 +550,7 @@ Partial Public Class ITEMLISTpr
                         Else
                             Select Case vxitemddd(i, 2).ToString   '추가한다
                                 Case "소비자가"
+                                    nu = True
                                     vxap0i = util.NullToNum(.Item("ec2"))
                                     yjn.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, config.xxPICEA, "원", -1, -1)
                                 ' Total units start from stock. When 소요량 is positive, box count
@@ -562,11 +563,11 @@ Partial Public Class ITEMLISTpr
                                     xgograz = 0
                                     xbosumke = 0
                                     xboxprd = Convert.ToInt32(util.NullToNum(.Item("box입수량")))
-                                    ' Both lookups are keyed by the item's box입수량, not by itemid;
+                                    ' Both lookups are keyed by the item's itemid;
                                     ' when no match is found, the box count or 발가 stays 0.
-                                    xc = yja.DefaultView.Find(xboxprd)
+                                    xc = yja.DefaultView.Find(xjchr)
                                     If xc > -1 Then xgograz = util.NullToNum(yja.DefaultView.Item(xc).Item("box"))
-                                    xc = yjb.DefaultView.Find(xboxprd)
+                                    xc = yjb.DefaultView.Find(xjchr)
                                     If xc > -1 Then xbosumke = Convert.ToInt32(util.NullToNum(yjb.DefaultView.Item(xc).Item("발가")))
                                     If xgogskf = 0 And xbosumke = 0 Then
                                         If vxitemddd(i, 2).ToString = "매출단위" Then
@@ -782,6 +783,7 @@ Partial Public Class ITEMLISTpr
                                     cjs = util.NullToStr(.Item("비고1"))
                                     vxap0i = util.SUBS(cjs, 721, 40)
                                 Case "이동구분"
+                                    vxap0i = ""
                                 Case "대리점", "납품선", "직인P"
                                     vxap0i = ""
                                 ' The code's index in config.a확장단가JW plus 12 selects which field
@@ -818,7 +820,7 @@ Partial Public Class ITEMLISTpr
                                 yjn.fpS.Cells(i_s, i - 1).Text = vxap0i
                             Else
                                 If vxitemddd(i, 4) = DECLAR.IMAGE Then
-                                    ItemUT.PHOTO인식(yjn.fpS, i_s, i - 1, util.NullToStr(.Item("품명_규격")), .Item("바코드").Text())
+                                    ItemUT.PHOTO인식(yjn.fpS, i_s, i - 1, util.NullToStr(.Item("품명_규격")), util.NullToStr(.Item("바코드")))
                                 Else
                                     If util.drTYPE(vxap0i) = "0" Then
                                         yjn.fpS.Cells(i_s, i - 1).Value = yjn.f숫자소트변환(vxap0i, vxitemddd(i, 4))
@@ -862,5 +864,8 @@ Partial Public Class ITEMLISTpr
         ' yis is set only on this path, after a non-empty sheet has been filled and totalled.
         yis = True
 
+        Finally
+            xconn.Close()
+        End Try
     End Sub
 End Class
