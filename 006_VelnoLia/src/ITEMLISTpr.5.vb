@@ -13,9 +13,9 @@ Partial Public Class ITEMLISTpr
         Try
             ' The yyyy/MM/dd pattern mirrors SQL Server style 111, so the string comparisons below
             ' order the same way as the dates.
-            Dim nowhtcs As String = gysr.ToString("yyyy/MM/dd")
+            Dim nowhtcs As String = gysr.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
             ' The lower bound is the same calendar day one year earlier.
-            Dim h15yht = DateAdd(DateInterval.Year, -1, gysr).ToString("yyyy/MM/dd")
+            Dim h15yht = DateAdd(DateInterval.Year, -1, gysr).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
 
             Dim clqzhi As String = gysr.ToString("yyyy")
             Dim sql As String = "AND ( convert(varchar(10),outdate,111)<='" & nowhtcs.ToString & "' ) AND ( convert(varchar(10),outdate,111)>='" & h15yht.ToString & "' and convert(varchar(10),outdate,111)<='" & clqzhi.ToString & "/12/31') AND ( left(convert(varchar(10),outdate,111),4)<='" & clqzhi.ToString & "' ) "
