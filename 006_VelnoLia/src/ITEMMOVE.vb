@@ -502,6 +502,7 @@ Public Class ITEMMOVE
 
         Conn = New OleDbConnection(config.ConnStr)
         Conn.Open()
+        Try
 
         ' Collects log text. It starts with the target code, and the second pass appends each
         ' moved code; the result is written once at the end.
@@ -521,7 +522,6 @@ Public Class ITEMMOVE
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
 
                 MsgBox("전표를 통합할 경우 동일 코드 끼리 변경할 수 없습니다." & 도서코드 & vbCrLf & lstMove.Items.Item(i).SubItems(1).Text, MsgBoxStyle.OkOnly)
-                Conn.Close()
                 Exit Sub
             End If
             ' The check is on by default. It stops the run when any 거래처 row has 적요 equal to the
@@ -535,7 +535,6 @@ Public Class ITEMMOVE
 
                     MsgBox("해당코드로 거래처에 파트리스트가 지정되어있습니다." & 도서코드 & vbCrLf & "거래처코드:" & util.NullToStr(rd.Item("거래처코드")) & vbCrLf & lstMove.Items.Item(i).SubItems(1).Text, MsgBoxStyle.OkOnly)
                     rd.Close()
-                    Conn.Close()
                     Exit Sub
                 End If
                 rd.Close()
@@ -546,7 +545,8 @@ Public Class ITEMMOVE
             cmd = Conn.CreateCommand
             cmd.CommandText = "Select Sum(총수량) From 도서재고 WHERE 코드=" & CStr(도서코드)
 
-            총수량 = 총수량 + cmd.ExecuteScalar
+            Dim 합계 As Object = cmd.ExecuteScalar
+            If 합계 IsNot Nothing AndAlso Not IsDBNull(합계) Then 총수량 = 총수량 + 합계
 
         End While
 
@@ -554,8 +554,7 @@ Public Class ITEMMOVE
             '통합
             STSTR = "도서재고 :" & 총수량 & vbCrLf & "변경후 도서코드 : " & lbNewCode.Text
 
-            cmd = New OleDbCommand(STSTR, Conn)
-            cmd.ExecuteNonQuery()
+            SQLSTR2 = SQLSTR2 & STSTR & vbCrLf
 
         End If
 
@@ -637,7 +636,9 @@ Public Class ITEMMOVE
         End While
 
         MainUt.F작업로그기록(Conn, SQLSTR2, "출판사 변경 및 통합", False, "", 0, "")
+        Finally
         Conn.Close()
+        End Try
 
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
@@ -694,6 +695,7 @@ Public Class ITEMMOVE
         Conn = New OleDbConnection(config.ConnStr)
 
         Conn.Open()
+        Try
 
         enumer = lstMove.CheckedIndices.GetEnumerator
         While enumer.MoveNext
@@ -880,7 +882,9 @@ Public Class ITEMMOVE
             Next
         End If
 
+        Finally
         Conn.Close()
+        End Try
 
     End Sub
 
