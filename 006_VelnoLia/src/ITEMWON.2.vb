@@ -162,6 +162,7 @@ Partial Public Class ITEMWON
             ' closed after it.
             Dim oleCon As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection(ConnStr)
             oleCon.Open()
+            Try
 
             lv복수품목.Items.Clear()
             For zax = 0 To al품목코드기억.Count - 1
@@ -183,7 +184,9 @@ Partial Public Class ITEMWON
                 lv복수품목.Items(zax).Checked = True
                 bt인쇄.Focus()
             Next
+            Finally
             oleCon.Close()
+            End Try
         End If
 
         yyj = True
