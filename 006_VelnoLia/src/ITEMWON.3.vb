@@ -49,15 +49,14 @@ Partial Public Class ITEMWON
             ' zaz to zba (the years DemoCheck gave) is the index range passed to cYY. One query per
             ' index is run for every checked item.
             For i = zaz To zba
-                strQuery = "select * from JAGO where INOUTGUBUN < 3 and JAGODATE >= ''" & cYY(i) & "''"
-                strQuery = "select JAGODATE " & strQuery
+                strQuery = "select * from JAGO where INOUTGUBUN < 3 and JAGODATE >= '" & cYY(i) & "'"
                 If cb지점.SelectedIndex = 0 Then
                     ' OLE DB binds ? markers by position, not by name, so the start date must be
                     ' added before the end date.
-                    strQuery = strQuery & " and " & gs정렬 & " and ITEMCODE = " & ig & " and (JAGODATE >= ?)" & " and (JAGODATE <= ?)" & " union all "
+                    strQuery = strQuery & " and " & gs정렬 & " and ITEMCODE = " & ig & " and (JAGODATE >= ?)" & " and (JAGODATE <= ?)"
                 Else
                     g지점 = config.OUTARR(cb지점.SelectedIndex)
-                    strQuery = strQuery & " and " & gs정렬 & " and ITEMCODE = " & ig & " and (JAGODATE >= ?)" & " and (JAGODATE <= ?)" & " and OUTCODE = " & g지점 & " union all "
+                    strQuery = strQuery & " and " & gs정렬 & " and ITEMCODE = " & ig & " and (JAGODATE >= ?)" & " and (JAGODATE <= ?)" & " and OUTCODE = " & g지점
                 End If
                 oDA = New OleDbDataAdapter(strQuery, oConn)
                 Try
