@@ -108,6 +108,7 @@ Partial Public Class ITEMWON
 
         sWHERE = ""
         conn.Open()
+        Try
         ' JEPNO < iJEPNO keeps only vouchers before this one, so zbk opens with the earlier
         ' movement total.
         SQL = "SELECT SUM(PYUN) as cntINOUT FROM ITEMINOUT WHERE JEPCODE = ? AND JEPNO < " & CStr(iJEPNO)
@@ -115,7 +116,7 @@ Partial Public Class ITEMWON
         adpt.SelectCommand.Parameters.AddWithValue("@JEPCODE", If(sJEPCODE, ""))
         dt = New DataTable
         adpt.Fill(dt)
-        If dt.Rows.Count > 0 Then
+        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0).Item("cntINOUT")) Then
             zbk = CDec(dt.Rows(0).Item("cntINOUT"))
         End If
 
@@ -133,7 +134,7 @@ Partial Public Class ITEMWON
                 End If
             Next
 
-            sWHERE = drLEFT(sWHERE, sWHERE.Length - 1)
+            sWHERE = sWHERE.TrimEnd(","c, " "c)
 
             dt출고 = New DataTable
             dt입고 = New DataTable
@@ -215,7 +216,7 @@ Partial Public Class ITEMWON
             SQL = "SELECT JEPSELLIST.*, ITEMSTOCK.STOCKIDX, OUTSTOCKNO, OUTKIND, WONGA, DANGA, PYUN, WONGA2, DANGA2 " &
                   "FROM JEPSELLIST, ITEMINOUT, ITEMSTOCK " &
                   "WHERE JEPSELLIST.JEPCODE = ? AND (CHULGO = " & CStr(yzd) & " OR IPGO = " & CStr(yzd) & ") " &
-                          "AND JEPSELLNO = '" & CStr(iJEPNO) & "' " &
+                          "AND JEPSELLNO = " & CStr(iJEPNO) & " " &
                           "AND JEPSELLIST.JEPCODE = ITEMINOUT.JEPCODE AND JEPSELLIST.JEPSELLNO = ITEMINOUT.JEPSELLNO AND JEPSELLIST.JEPSELLIDX = ITEMINOUT.JEPSELLIDX AND ITEMSTOCK.STOCKSEQ = ITEMINOUT.STOCKSEQ " &
                           "AND PCODE = ? AND INPUTPOS = " & CStr(yzd) & " " &
                   "ORDER BY JEPSELLIDX"
@@ -238,7 +239,9 @@ Partial Public Class ITEMWON
         adpt.Fill(dtINOUT)
 
         ' Every query has run by now, and the rest works only on the in-memory tables and zbw.
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
         For i = 0 To dtINOUT.Rows.Count - 1
             With dtINOUT.Rows(i)
