@@ -436,6 +436,7 @@ Partial Public Class ITEMWON
                     ' kindTotal(9), never balAmt or sumAmt. Its sign flips with config.cfgFWORK:
                     ' subtracted when it is 31, added otherwise.
                     kindTotal(9) = kindTotal(9) + curDS
+                    d7단가 = curPANA - curPANB
                     If config.cfgFWORK = 31 Then
                         balQty3 = balQty3 - curDS
                     Else
@@ -452,6 +453,7 @@ Partial Public Class ITEMWON
                     ' balQty3 and counts in kindTotal(10). With any other yyv, kinds 24 and
                     ' 25 match no branch.
                     kindTotal(10) = kindTotal(10) + curDS
+                    d7단가 = curPANA - curPANB
                     balQty3 = balQty3 - curDS
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106710), True)).Text = util.TRA(balQty1, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106718), -1, -1)
                     sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106724), True)).Text = util.TRA(curDS, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106734), -1, -1)
