@@ -335,6 +335,7 @@ Public Class ITEM_HIS
         Else
             util.SIGN("20", 3, "조회기간을 지정하지않았습니다.", True, False, True)
             LstItem.RowCount = 0
+            Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
 
@@ -363,6 +364,7 @@ Public Class ITEM_HIS
         Else
             util.SIGN("19", 2, "창고입고의 조회기능을 사용할수 없습니다.", True, False, True)
             LstItem.RowCount = 0
+            Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
 
@@ -414,9 +416,9 @@ Public Class ITEM_HIS
             as품명 = "SELECT TOP " & CStr(li지정이력개수 - mdt창고이력.Rows.Count) & " * FROM (" + as품명
 
             If 선택품명 > 0 Then
-                as품명 = as품명 & ls원장 & CStr(miACTIVE) & " AND (품명=" & CStr(선택품명)
+                as품명 = as품명 & CStr(miACTIVE) & ls원장 & " AND (품명=" & CStr(선택품명) & ")"
             Else
-                as품명 = as품명 & ls원장 & " AND (품번=" & CStr(miACTIVE)
+                as품명 = as품명 & CStr(miACTIVE) & ls원장 & " AND (품번=" & CStr(miACTIVE) & ")"
             End If
             ' Only one document filter applies, since the menu handlers keep exactly one item
             ' checked. The sales group is KIND 1, 3, 19 and 22 and the purchase group is 2, 4 and
@@ -550,16 +552,16 @@ Public Class ITEM_HIS
                                 LstItem.Cells(li항목행, mfpUTIL.pos("구분", True, True)).ForeColor = Color.Blue
                             End If
                         End If
-                        ' When 출전화 has text, the date and amount cells each combine two fields
+                        ' When 출전화 has text, the date and 이동전화 cells each combine two fields
                         ' with a space; otherwise each takes a single field.
                         If util.NullToStr(.Item("출전화")).Trim.Length > 0 Then
                             LstItem.Cells(li항목행, mfpUTIL.pos("년월일", True, True)).Text = util.NullToStr(.Item("출하일")) + " " + util.NullToStr(.Item("출전화"))
                             LstItem.Cells(li항목행, mfpUTIL.pos("수량", True, True)).Text = CStr(.Item("출전화및차번"))
-                            LstItem.Cells(li항목행, mfpUTIL.pos("금액", True, True)).Text = util.NullToStr(.Item("이동전화")) + " " + util.NullToStr(.Item("이동전주소1"))
+                            LstItem.Cells(li항목행, mfpUTIL.pos("이동전화", True, True)).Text = util.NullToStr(.Item("이동전화")) + " " + util.NullToStr(.Item("이동전주소1"))
                         Else
                             LstItem.Cells(li항목행, mfpUTIL.pos("년월일", True, True)).Text = util.NullToStr(.Item("출하일")) '--노전표
                             LstItem.Cells(li항목행, mfpUTIL.pos("수량", True, True)).Text = CStr(.Item("출전화및차번"))
-                            LstItem.Cells(li항목행, mfpUTIL.pos("금액", True, True)).Text = util.NullToStr(.Item("이동전화")) '--노전표
+                            LstItem.Cells(li항목행, mfpUTIL.pos("이동전화", True, True)).Text = util.NullToStr(.Item("이동전화")) '--노전표
                         End If
 
                         ' The movement uses the quantity picture and the balance the price
@@ -573,6 +575,7 @@ Public Class ITEM_HIS
                         LstItem.Cells(li항목행, mfpUTIL.pos("금액", True, True)).Text = util.TRG(CDec(.Item("금액")), "%%%%%%30%%%%%%", "%30%")
                         LstItem.Cells(li항목행, mfpUTIL.pos("적요", True, True)).Text = CStr(.Item("적요"))
                         LstItem.Cells(li항목행, mfpUTIL.pos("번호", True, True)).Text = util.NullToStr(.Item("번호"))
+                        LstItem.Cells(li항목행, mfpUTIL.pos("KIND", True, True)).Text = CStr(li코드)
 
                         ' The unit cell that follows is filled by letting mErrLog process this
                         ' view row, then copying the 단위 text from mSHEET's first row, starting at
@@ -1091,6 +1094,7 @@ Public Class ITEM_HIS
 
                     _NewIndex = _NewIndex + 1
                 End If
+                _kindGroup = CInt(_ary(1, _index))
                 ' Rows whose KIND equals _kindGroup add their movement and amount to the group.
                 ' Other rows instead append a kind label, the formatted amount and 출전화 to the
                 ' slot-6 text, separated by commas.
