@@ -50,14 +50,15 @@ Public Class ITEM_로트
         Next
         query += ") GROUP BY CL.ITEMCODE, CL.SHOPCODE "
         sql += query
-        Dim adapter As New OleDb.OleDbDataAdapter(sql, New OleDb.OleDbConnection(config.ConnStr))
-        lotTable = New DataTable
-        Try
-            ' On failure lotTable stays empty, so 로트수량 returns 0 for every item.
-            adapter.Fill(lotTable)
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
+        Using conn As New OleDb.OleDbConnection(config.ConnStr), adapter As New OleDb.OleDbDataAdapter(sql, conn)
+            lotTable = New DataTable
+            Try
+                ' On failure lotTable stays empty, so 로트수량 returns 0 for every item.
+                adapter.Fill(lotTable)
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
+        End Using
         lotTable.DefaultView.Sort = "ITEMCODE ASC"
     End Sub
 End Class
