@@ -247,19 +247,19 @@ Public Class IWOLJEGO
         Select Case icol
             Case flEA.pos("1월실재고", True, True)
                 tmp19 = drVAL(fpS.Cells(irow, flEA.pos("1월실재고", True, True)).Text, True)
-                ' The total starts from the 1월 cell and then adds the cells for months 1 through
+                ' The total starts from the 1월 cell and then adds the cells for months 2 through
                 ' 12, writing the formatted result to 실재고금액.
-                For i As Integer = 1 To 12
+                For i As Integer = 2 To 12
                     tmp19 += drVAL(fpS.Cells(irow, flEA.pos(PSTR(i) & "월실재고", True, True)).Text, True)
                 Next
                 fpS.Cells(irow, flEA.pos("실재고금액", True, True)).Text = TRA(tmp19, xxPICEA, "", -1, -1)
 
             Case flEA.pos("1월택가재고", True, True)
                 tmp19 = drVAL(fpS.Cells(irow, flEA.pos("1월택가재고", True, True)).Text, True)
-                ' Starts from the 1월택가재고 cell and subtracts months 1 through 12, writing the
+                ' Starts from the 1월택가재고 cell and adds months 2 through 12, writing the
                 ' result to 택가재고.
-                For i As Integer = 1 To 12
-                    tmp19 -= drVAL(fpS.Cells(irow, flEA.pos(PSTR(i) & "월택가재고", True, True)).Text, True)
+                For i As Integer = 2 To 12
+                    tmp19 += drVAL(fpS.Cells(irow, flEA.pos(PSTR(i) & "월택가재고", True, True)).Text, True)
                 Next
                 fpS.Cells(irow, flEA.pos("택가재고", True, True)).Text = TRA(tmp19, xxPICEA, "", -1, -1)
 
@@ -397,6 +397,7 @@ Public Class IWOLJEGO
         ' only on the next line.
         rd본사.Checked = True
         ispis업무 = True
+        lb지점코드 = 1
         ck현재고.Visible = False
 
         F화면출력()
@@ -602,6 +603,7 @@ Public Class IWOLJEGO
         lb대분류명.Text = Fps대분류.Cells(iaP, 1).Text
 
         conn = New System.Data.OleDb.OleDbConnection(ConnStr)
+        Try
         conn.Open()
 
 
@@ -635,7 +637,6 @@ Public Class IWOLJEGO
             Else
                 F버튼(False)
                 Me.Cursor = Cursors.Arrow
-                conn.Close()
                 Exit Sub
             End If
 
@@ -668,9 +669,9 @@ Public Class IWOLJEGO
                 imain = .Item("maincode")
                 na = .Item("NA")
 
-                fpS.Cells(i18, flEA.pos("단위", True, True)).Text = ""
-                fpS.Cells(i18, flEA.pos("규격", True, True)).Text = .Item("단위")
-                fpS.Cells(i18, flEA.pos("브랜드", True, True)).Text = .Item("규격")
+                fpS.Cells(i18, flEA.pos("단위", True, True)).Text = .Item("단위")
+                fpS.Cells(i18, flEA.pos("규격", True, True)).Text = .Item("규격")
+                fpS.Cells(i18, flEA.pos("브랜드", True, True)).Text = .Item("브랜드")
                 fpS.Cells(i18, flEA.pos("분류", True, True)).Text = .Item("거래처")
                 fpS.Cells(i18, flEA.pos("품번", True, True)).Text = .Item("일련번호")
                 fpS.Cells(i18, flEA.pos("품명", True, True)).Text = .Item("품명")
@@ -712,7 +713,10 @@ Public Class IWOLJEGO
 
         Next
 
-        conn.Close()
+        Finally
+            conn.Close()
+            Me.Cursor = Cursors.Arrow
+        End Try
 
         If lb지점코드 = 1 Then
             ' The first three text columns are editable for head office and locked for branches.
@@ -752,7 +756,7 @@ Public Class IWOLJEGO
         If isup데이타관리 = False Then Return True
         Dim cnt As Integer = F업데이트처리()
         MsgBox(cnt & "건이 처리 되었습니다.")
-        Return True
+        Return Not isup데이타관리
     End Function
 #End Region
 
@@ -808,12 +812,12 @@ Public Class IWOLJEGO
                     R.Close()
 
                     If ioR1 > 0 Then
-                        cmd.CommandText = "UPDATE 본사재고수량" & cYY(Icy이월연도) & " as vb_shop_stock Set 택가단가 = " & JEGO단가 & " , 택가재고 =  " & itmp19 &
+                        cmd.CommandText = "UPDATE 본사재고수량" & cYY(Icy이월연도) & " as vb_shop_stock Set 택가단가 = " & JEGO택가단가 & " , 택가재고 =  " & itmp19 &
                         " WHERE vb_shop_stock.품번 = " & iMA
                     Else
 
                         cmd.CommandText = "INSERT INTO 본사재고수량" & cYY(Icy이월연도) & " (품번,택가단가,택가재고) " &
-                           " VALUES (  " & iMA & ", " & JEGO단가 & ", " & itmp19 & REPL("R", 12) & " ) "
+                           " VALUES (  " & iMA & ", " & JEGO택가단가 & ", " & itmp19 & " ) "
                     End If
                 Else  '지점
                     ' A branch row is counted by both item and branch code.
@@ -828,12 +832,12 @@ Public Class IWOLJEGO
                     R.Close()
 
                     If ioR1 > 0 Then
-                        cmd.CommandText = "UPDATE 지점현재고년월정보" & cYY(Icy이월연도) & "  as vb_shop_stock Set 입고단가 = " & JEGO단가 & " , 재고수량 =  " & txt할인율 &
-                        " WHERE vb_shop_stock.품번 = " & iMA
+                        cmd.CommandText = "UPDATE 지점현재고년월정보" & cYY(Icy이월연도) & "  as vb_shop_stock Set 입고단가 = " & JEGO단가 & " , 재고수량 =  " & itmp19 &
+                        " WHERE vb_shop_stock.품번 = " & iMA & " AND vb_shop_stock.거래처 = " & drVAL(lb거래처코드.Text, True)
                     Else
 
                         cmd.CommandText = "INSERT INTO 지점현재고년월정보" & cYY(Icy이월연도) & "  (품번,거래처,입고단가,재고수량 " &
-                                ") VALUES (  " & iMA & ", " & drVAL(lb거래처코드.Text, True) & ", " & JEGO단가 & ", " & txt할인율 & " ) "
+                                ") VALUES (  " & iMA & ", " & drVAL(lb거래처코드.Text, True) & ", " & JEGO단가 & ", " & itmp19 & " ) "
                     End If
 
                 End If
@@ -844,6 +848,7 @@ Public Class IWOLJEGO
                     Catch ex As Exception
                         MsgBox(ex.Message & "입니다.")
                         F업데이트처리 = False
+                        conn.Close()
                         Exit Function
                     End Try
                 End If
