@@ -202,23 +202,20 @@ Public Class IWOL_DANGA
 
         cn = New OleDbConnection(ConnStr)
         cn.Open()
+        Try
 
         '새 년도 기초데이터가 생성된것이 있으면 중복이므로 alert
         If Not BeTable(cn, "dgBMOV" & sNewYear) Then
             ' Both guards close the connection, reset the UI and return before any table is
             ' created.
-            cn.Close()
-            Cursor = Cursors.Arrow
-            SetEndForm(False)
+            Me.Invoke(New MethodInvoker(AddressOf SetEndFormUI))
             MsgBox("기초자료를 이미 생성한 연도입니다." & vbCr & _
                     vbCr & "기존 자료를 삭제하고 다시 시작하십시요.", MsgBoxStyle.Information, "기초자료 생성-" & sNewYear)
             Exit Sub
         End If
         '전기말 기초데이터가 존재하지 않으면 종료 alert
         If Not BeTable(cn, "dgBMOV" & sOldYear) Then
-            cn.Close()
-            Cursor = Cursors.Arrow
-            SetEndForm(False)
+            Me.Invoke(New MethodInvoker(AddressOf SetEndFormUI))
             MsgBox("전기가 존재하지 않는 데이터입니다." & vbCr & vbCr & _
                     "해당년도의 마감을 실행하지 않았거나, 기초자료가 없습니다.", MsgBoxStyle.Information, "기말자료 생성-" & sOldYear)
             Exit Sub
@@ -273,7 +270,6 @@ Public Class IWOL_DANGA
         ' CSUNIB is given December of the old year as both the data month and the reference month.
         Dim U As New CSUNIB(cn, sOldMonth, s기준월)
 
-        Cursor = Cursors.Arrow
 
         '--------------------------------------------------------
         Dim bf, af, cf As Integer
@@ -281,7 +277,7 @@ Public Class IWOL_DANGA
         Dim D잔액 As Decimal
 
         ' The bar is sized to the item count on the worker, and cnt rises by one for each item.
-        PBar1.Maximum = dy.Rows.Count
+        Me.Invoke(New Action(Of Integer)(AddressOf SetBarStart), dy.Rows.Count)
         cnt = 0
         Dim cntJakMstRecord As Integer
 
@@ -361,7 +357,9 @@ Public Class IWOL_DANGA
                 cmd.ExecuteNonQuery()
             End If
         Next
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         '--------------------------------------------------------
 
         bBreak = True
@@ -369,10 +367,18 @@ Public Class IWOL_DANGA
         If is자동실행 = False Then MsgBox("작업완료", vbOKOnly)
 
         If is작업후닫기 Then
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End If
 
 
+    End Sub
+    Private Sub SetEndFormUI()
+        Cursor = Cursors.Arrow
+        SetEndForm(False)
+    End Sub
+    Private Sub SetBarStart(ByVal nMax As Integer)
+        Cursor = Cursors.Arrow
+        PBar1.Maximum = nMax
     End Sub
 	''' <summary>
 	''' Any running worker is aborted when the form closes.
