@@ -30,7 +30,8 @@ Public Class ImageDB
       cmd = New OleDbCommand
       cmd.Connection = conn
       cmd.CommandType = CommandType.Text
-      cmd.CommandText = "SELECT Max(pid) FROM Photos"
+      cmd.CommandText = "insert Photos (pid,photo) VALUES (@pid,@photo)"
+      conn.Open()
       fs = New FileStream(fname, FileMode.Open, FileAccess.Read, FileShare.Read)
       ' ReDim takes an upper bound, hence Length - 1: a 2048-byte file gives cache(2047), which is
       ' 2048 elements.
@@ -39,13 +40,12 @@ Public Class ImageDB
       fs.Close()
       cmd.Parameters.AddWithValue("@pid", TextBox1.Text.Trim)
       cmd.Parameters.AddWithValue("@photo", cache)
-      ' On an empty table Max yields DBNull, which Convert.ToInt32 rejects, so control drops into
-      ' the Catch.
-      pid = Convert.ToInt32(cmd.ExecuteScalar())
+      cmd.ExecuteNonQuery()
 
     Catch
       '에러시
     Finally
+      conn.Close()
     End Try
   End Function
 
@@ -76,8 +76,10 @@ Public Class ImageDB
     ' placeholders appear in the SQL.
     cmd.Parameters.Add("@pid", OleDbType.VarChar, 20).Value = TextBox1.Text.Trim
     cmd.Parameters.Add("@photo", OleDbType.Binary, cache.Length).Value = cache
+    conn.Open()
     cmd.ExecuteNonQuery()
     cmd.Dispose()
+    conn.Close()
   End Function
 
   Function DBToPictureBox()
@@ -92,6 +94,7 @@ Public Class ImageDB
     Dim PictureBox1 As PictureBox
     Dim TextBox1 As TextBox
     cmd.Parameters("@pid").Value = util.TRIM(TextBox1.Text)
+    conn.Open()
     Dim data As Object = cmd.ExecuteScalar()
     ' ExecuteScalar gives Nothing when no row matches, leaving the picture box unchanged.
     If data Is Nothing Then
@@ -101,6 +104,7 @@ Public Class ImageDB
       PictureBox1.Image = Image.FromStream(stream)
     End If
     cmd.Dispose()
+    conn.Close()
   End Function
 
   Function DBToPictureBox2()
