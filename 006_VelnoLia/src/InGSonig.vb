@@ -163,7 +163,7 @@ Public Class InGSonig
 
         xgum = sender.tag
 
-        Select Case sender.tag.ToString
+        Select Case CStr(sender.tag)
             Case "gum"
                 tb금액.SelectAll()
 
