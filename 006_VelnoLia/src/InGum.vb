@@ -166,7 +166,7 @@ Public Class InGum
     Dim wk승인 As Boolean
 
     ''' <summary>
-    ''' Parallel to cb카드 and cb통장: entry i is {counterparty code, NullToNum of 계정코드} for combo item
+    ''' Parallel to cb카드 and cb통장: entry i is {counterparty code, NullToNum of its fee rate} for combo item
     ''' i, so a combo's SelectedIndex indexes straight into its array. Both are rebuilt together
     ''' with the combos.
     ''' </summary>
@@ -479,13 +479,13 @@ Public Class InGum
         '권한실행
         If Not ChkPass(CKENABLED계정편집가능, 79, "") _
             Or SUBS(config.cfg거래처조회환경, 3, 1) <> "1" Then
-            WkSQL = "SELECT 거래처코드, 거래처명, 계좌번호, 계정코드 FROM 거래처TBL " _
-                & "WHERE 계정코드 = 25 AND 거래처구분 = 3 " _
+            WkSQL = "SELECT 거래처코드, 거래처명, 계좌번호, 계정코드, 거래처구분 FROM 거래처TBL " _
+                & "WHERE 계정코드 = 25 AND 거래처구분 IN (2, 3) " _
                 & "ORDER BY 3 DESC, 4 DESC, 거래처명"
 
         Else
             WkSQL = "SELECT TBL.*,ROSTER.구분, ROSTER.지점, ROSTER.사원 FROM 거래처TBL TBL LEFT OUTER JOIN ROSTER ON TBL.거래처코드 = ROSTER.CUST " _
-                & "WHERE 거래처구분 = 3"
+                & "WHERE 거래처구분 IN (2, 3)"
 
         End If
 
@@ -515,7 +515,7 @@ Public Class InGum
         DT.DefaultView.RowFilter = "계정코드=25 AND 거래처구분=3" & FILTER
         For I = 0 To DT.DefaultView.Count - 1
             With DT.DefaultView
-                wkCARD계좌.Add(New Object() {.Item(I).Item("거래처코드"), NullToNum(.Item(I).Item("계정코드"))})
+                wkCARD계좌.Add(New Object() {.Item(I).Item("거래처코드"), NullToNum(GuraeRead(PMTXRATE, CInt(.Item(I).Item("거래처코드")), False, False))})
                 cb통장.Items.Add(.Item(I).Item("거래처명"))
             End With
         Next
@@ -524,7 +524,7 @@ Public Class InGum
         DT.DefaultView.RowFilter = "계정코드=25 AND 거래처구분=2" & FILTER
         For I = 0 To DT.DefaultView.Count - 1
             With DT.DefaultView
-                wkCARD.Add(New Object() {.Item(I).Item("거래처코드"), NullToNum(.Item(I).Item("계정코드"))})
+                wkCARD.Add(New Object() {.Item(I).Item("거래처코드"), NullToNum(GuraeRead(PMTXRATE, CInt(.Item(I).Item("거래처코드")), False, False))})
                 cb카드.Items.Add(.Item(I).Item("거래처명"))
             End With
         Next
@@ -974,9 +974,9 @@ Public Class InGum
             Me.tb입금대체거래처.Enabled = False
 
             Me.tb승인번호.Enabled = False
-            ' Only kind 3 picks receivable notes; every other kind, 22 included, picks payable.
+            ' Receipt kinds 3 and 22 pick receivable notes; every other kind picks payable.
             ' The change runs rd지급어음_CheckedChanged, which sets the note counterparty.
-            If InWorkKind = 3 Then
+            If InWorkKind = 3 Or InWorkKind = 22 Then
                 Me.rd받을어음.Checked = True
             Else
                 Me.rd지급어음.Checked = True
