@@ -3,6 +3,8 @@ Imports System.Data.OleDb
 Partial Public Class InGumCard
     Inherits System.Windows.Forms.Form
 
+    Private m포인트설정 As Double
+
     ''' <summary>
     ''' Handles the approve/cancel button. It builds an sCardInfo from the form fields and sends it
     ''' to the terminal through 카드승인및취소요청. On success it either relabels the existing ledger row as
@@ -223,8 +225,9 @@ Partial Public Class InGumCard
         End If
         카드승인및취소요청 = C단말기.go카드승인및취소(drVAL(tb승인금액.Text, True))
 
-        ' After the call returns, the key is written "out" in every case. 카드결제내역저장 later reads
-        ' this same key with cfg숫자.
+        ' After the call returns, the key is written "out" in every case. Its value is kept first in
+        ' m포인트설정, which 카드결제내역저장 reads later.
+        m포인트설정 = cfg숫자("PC_dr포스_포인트", "1", "")
         cfg("PC_dr포스_포인트", "out")
 
     End Function
@@ -350,7 +353,7 @@ Partial Public Class InGumCard
         ' and 면세금액 are replaced only where the form had a nonzero value. Example: 10,000
         ' requested, all taxable, terminal returns 9,000 → 과세금액 and 금액합계 become 9,000 and 면세금액
         ' stays 0.
-        If cfg숫자("PC_dr포스_포인트", "1", "") = 2 Then
+        If m포인트설정 = 2 Then
             If drVAL(pResult.금액, True) <> pWork.GUM Then
 
                 If drVAL(tb과세금액.Text, True) <> 0 Then
