@@ -142,10 +142,11 @@ Public Class InHalin
         mCFGval = util.cfgRead(mCFGHead, mCFGitem, "")
         If mCFGval = "" Then mCFGval = mCFGitem
 
-        ' The first character of the stored value is converted to a number. 0 selects taxable, 1
-        ' selects exempt, and anything else selects zero-rated. Each selection fires the category
-        ' handler, which may clear and disable the tax box.
-        Select Case CInt(util.drVAL(util.SUBS(mCFGval, 1, 1), True))
+        ' A stored "면세" or "영세" maps to 1 or 2; otherwise the first character of the stored value
+        ' is converted to a number. 0 selects taxable, 1 selects exempt, and anything else selects
+        ' zero-rated. Each selection fires the category handler, which may clear and disable the
+        ' tax box.
+        Select Case If(mCFGval = "면세", 1, If(mCFGval = "영세", 2, CInt(util.drVAL(util.SUBS(mCFGval, 1, 1), True))))
             Case 0
                 rd과세.Checked = True
             Case 1
@@ -517,11 +518,15 @@ Public Class InHalin
             Dim conn As OleDbConnection = New OleDbConnection(config.ConnStr)
             conn.Open()
             Dim f As New 포인트관리
-            f.p거래처코드 = mCust
-            f.F포인트재계산(conn)
+            Try
+                f.p거래처코드 = mCust
+                f.F포인트재계산(conn)
 
-            lb현재포인트.Text = f.tb현재포인트.Text
-            conn.Close()
+                lb현재포인트.Text = f.tb현재포인트.Text
+            Finally
+                f.Dispose()
+                conn.Close()
+            End Try
         End If
     End Sub
 
@@ -535,6 +540,7 @@ Public Class InHalin
         f.p거래처코드 = mCust
         f.ShowDialog()
         lb현재포인트.Text = f.tb현재포인트.Text
+        f.Dispose()
     End Sub
 
 End Class
