@@ -113,13 +113,13 @@ Partial Module Initial
             Else
                 SUB회계장부 = New String() {"거래원장", "매출장", "매입장", "미수장", "매입마감", "영업실적", "손익계산서 작성", "전표입력", "세금계산서", "텍스계산", "카드내역", "월계표", "V.A.T신고", "계약전표입력"}
                 ' The patch stays inside the Else because only the fourteen-item list has indexes
-                ' 10 and 11; on the three-item IT마켓 list these writes would raise
+                ' 9 and 12; on the three-item IT마켓 list these writes would raise
                 ' IndexOutOfRangeException. It runs only when the 거래처등록 setting reads 0, and each
                 ' entry is replaced by what STRT returns for that entry and the two tab-bearing
                 ' strings.
                 If util.cfg숫자("거래처등록", "", "") = 0 Then
-                    SUB회계장부(10) = STRT(SUB회계장부(10), "텍스계산" & vbTab & vbTab, vbTab & "마감계산")
-                    SUB회계장부(11) = STRT(SUB회계장부(11), "V.A.T" & vbTab, vbTab & "부가세자료")
+                    SUB회계장부(9) = STRT(SUB회계장부(9), "텍스계산" & vbTab & vbTab, vbTab & "마감계산")
+                    SUB회계장부(12) = STRT(SUB회계장부(12), "V.A.T" & vbTab, vbTab & "부가세자료")
                 End If
             End If
 
