@@ -8,9 +8,9 @@ Partial Module Initial
         ' of each row holds the setting key, which is added to x개별환경리스트.
         Dim s As New Gita2
         x개별환경리스트 = New ArrayList
-        ' Cases 0 to 8 run in order. The three print groups come from the same loader, called with
+        ' Cases 0 to 9 run in order. The three print groups come from the same loader, called with
         ' "1", "2" and "3".
-        For i As Integer = 0 To 8
+        For i As Integer = 0 To 9
             Dim ar As Object(,)
             Select Case i
                 Case 0
