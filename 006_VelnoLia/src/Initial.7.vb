@@ -127,6 +127,10 @@ Partial Module Initial
         If svDT.Rows.Count > 0 Then
             Return util.NullToNum(svDT.Rows(0).Item("금액"))
         Else
+            svDA.SelectCommand.CommandText = "SELECT 구분명,비고 FROM 회사설정자료  where 구분명=?"
+            Dim svCB As New OleDb.OleDbCommandBuilder(svDA)
+            svDT = New DataTable()
+            svDA.Fill(svDT)
             svDR = svDT.NewRow()
             svDR("구분명") = cField
         End If
@@ -153,6 +157,10 @@ Partial Module Initial
         If svDT.Rows.Count > 0 Then
             Return util.NullToNum(svDT.Rows(0).Item("금액"))
         Else
+            svDA.SelectCommand.CommandText = "SELECT 구분명,비고 FROM 회사설정자료  where 구분명=?"
+            Dim svCB As New OleDb.OleDbCommandBuilder(svDA)
+            svDT = New DataTable()
+            svDA.Fill(svDT)
             svDR = svDT.NewRow()
         End If
         svDR("구분명") = cField
@@ -244,6 +252,7 @@ Partial Module Initial
     Public Function GEJONG_READ(ByVal ParaConn As OleDb.OleDbConnection) As Boolean
         x초기화프로세스 = "F계정명칭일괄읽기"
         If xGEJONG = True Then
+            x초기화프로세스 = ""
             Return True
         End If
         SOS2.RGUR_LOAD() '<-- 계정명칭로딩
