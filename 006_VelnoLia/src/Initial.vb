@@ -128,13 +128,13 @@ Partial Module Initial
                 
                 ' When c버전 contains the text BUSINESS_NO, COMP_TEL3 gets SALE_USER unchanged;
                 ' otherwise it gets SALE_USER+1, e.g. 5 becomes 6. The UPDATE targets the row
-                ' whose BUSINESS_NO equals SALE_USER.
+                ' by the BUSINESS_NO read from the found row.
                 If drAT("BUSINESS_NO", c버전, False) > 0 Then
                     xUSER2 = CInt(r0("SALE_USER"))
                 Else
                     xUSER2 = CInt(r0("SALE_USER") + 1)
                 End If
-                xUSER = CInt(r0("SALE_USER"))
+                xUSER = CInt(r0("BUSINESS_NO"))
                 r0 = Nothing
                 ' With 메인 blank, DEMO_COMP_MAN is left untouched. The branch below is identical
                 ' except that it also writes 메인 there.
@@ -146,13 +146,13 @@ Partial Module Initial
                 
             Else 
                 If 메인.Trim() = "" Then
-                    ' The INSERT is positional with 22 values. The date, MAC string and CPU are
-                    ' each written twice, so the value order must match the table's column order
-                    ' exactly.
-                    strSql = "INSERT INTO STOCK_COMP_TABLE Values(" & "'NO'" & ", " & "'" & SqlQ(c상호) & "'" & ", " & "'" & SqlQ(config.svCOMPNO) & "'" & ", " &  "'" & SqlQ(config.svCOMPMAN) & "'" & ", " &  "'" & SqlQ(config.svCOMPUP) & "'" & ", " &  "'" & SqlQ(config.svCOMPJONG) & "'" & ", " &  "'" & SqlQ(c전화) & "'" & ", " &  "'" & SqlQ(config.svCOMPZIP) & "'" & ", " &  "'" & SqlQ(config.svCOMPJUSO) & "'" & ", " &  "'" & SqlQ(config.svCOMPFAX) & "'" & ", " &  "'" & SqlQ(config.svCOMPCELL) & "'" & ", " &  "'" & SqlQ(config.svCOMPJUSO2) & "'" & ", " &  "'" & cDate2 & "'" & ", " &  "'" & cDate2 & "'" & ", " &  "'" & SqlQ(config.xMacAddrSort) & "'" & ", " &  "'" & SqlQ(config.xMacAddrSort) & "'" & ", " &  "'" & SqlQ(config.xCPU) & "'" & ", " &  "'" & SqlQ(config.xCPU) & "'" & ", " &  "'" & SqlQ(c버전) & "'" & ", " &  "'" & SqlQ(c약관동의) & "'" & ", " &  "'" & SqlQ(config.XDB) & "'" & ", " &  "'" & SqlQ(xBASE) & "'" &  ")" 
+                    ' The INSERT is positional with 24 values. The date, MAC string, CPU and the
+                    ' blank 메인 are each written twice, so the value order must match the table's
+                    ' column order exactly.
+                    strSql = "INSERT INTO STOCK_COMP_TABLE Values(" & "'NO'" & ", " & "'" & SqlQ(c상호) & "'" & ", " & "'" & SqlQ(config.svCOMPNO) & "'" & ", " &  "'" & SqlQ(config.svCOMPMAN) & "'" & ", " &  "'" & SqlQ(config.svCOMPUP) & "'" & ", " &  "'" & SqlQ(config.svCOMPJONG) & "'" & ", " &  "'" & SqlQ(c전화) & "'" & ", " &  "'" & SqlQ(config.svCOMPZIP) & "'" & ", " &  "'" & SqlQ(config.svCOMPJUSO) & "'" & ", " &  "'" & SqlQ(config.svCOMPFAX) & "'" & ", " &  "'" & SqlQ(config.svCOMPCELL) & "'" & ", " &  "'" & SqlQ(config.svCOMPJUSO2) & "'" & ", " &  "'" & cDate2 & "'" & ", " &  "'" & cDate2 & "'" & ", " &  "'" & SqlQ(config.xMacAddrSort) & "'" & ", " &  "'" & SqlQ(config.xMacAddrSort) & "'" & ", " &  "'" & SqlQ(config.xCPU) & "'" & ", " &  "'" & SqlQ(config.xCPU) & "'" & ", " &  "'" & SqlQ(메인) & "'" & ", " &  "'" & SqlQ(메인) & "'" & ", " &  "'" & SqlQ(c버전) & "'" & ", " &  "'" & SqlQ(c약관동의) & "'" & ", " &  "'" & SqlQ(config.XDB) & "'" & ", " &  "'" & SqlQ(xBASE) & "'" &  ")" 
                 Else
-                    ' Same as the branch above, plus 메인 twice before the version, giving 24
-                    ' values.
+                    ' Same as the branch above, with a non-blank 메인 twice before the version,
+                    ' giving 24 values.
                     strSql = "INSERT INTO STOCK_COMP_TABLE Values(" & "'NO'" & ", " & "'" & SqlQ(c상호) & "'" & ", " & "'" & SqlQ(config.svCOMPNO) & "'" & ", " &  "'" & SqlQ(config.svCOMPMAN) & "'" & ", " &  "'" & SqlQ(config.svCOMPUP) & "'" & ", " &  "'" & SqlQ(config.svCOMPJONG) & "'" & ", " &  "'" & SqlQ(c전화) & "'" & ", " &  "'" & SqlQ(config.svCOMPZIP) & "'" & ", " &  "'" & SqlQ(config.svCOMPJUSO) & "'" & ", " &  "'" & SqlQ(config.svCOMPFAX) & "'" & ", " &  "'" & SqlQ(config.svCOMPCELL) & "'" & ", " &  "'" & SqlQ(config.svCOMPJUSO2) & "'" & ", " &  "'" & cDate2 & "'" & ", " &  "'" & cDate2 & "'" & ", " &  "'" & SqlQ(config.xMacAddrSort) & "'" & ", " &  "'" & SqlQ(config.xMacAddrSort) & "'" & ", " &  "'" & SqlQ(config.xCPU) & "'" & ", " &  "'" & SqlQ(config.xCPU) & "'" & ", " &  "'" & SqlQ(메인) & "'" & ", " &  "'" & SqlQ(메인) & "'" & ", " &  "'" & SqlQ(c버전) & "'" & ", " &  "'" & SqlQ(c약관동의) & "'" & ", " &  "'" & SqlQ(config.XDB) & "'" & ", " &  "'" & SqlQ(xBASE) & "'" &  ")" 
                 End If
                 
