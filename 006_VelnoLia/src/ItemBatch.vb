@@ -30,8 +30,8 @@ Public Class ItemBatch
         ' OleDb binds ? placeholders by position, so the parameters fill them in the order they
         ' are added.
         comm.CommandText = "UPDATE 상품 SET 상품명=? WHERE 상품명=?"
-        comm.Parameters.AddWithValue("?", tb찾아서.Text)
         comm.Parameters.AddWithValue("?", tb바꾸기.Text)
+        comm.Parameters.AddWithValue("?", tb찾아서.Text)
 
         Try
             comm.ExecuteNonQuery()
@@ -39,8 +39,9 @@ Public Class ItemBatch
             MsgBox(ex.Message)
             Me.Finalize()
             conn.Close()
+            Exit Sub
         End Try
-        ' Runs, with the message below, even after Catch has shown an error.
+        ' Runs, with the message below, only when the update did not throw.
         conn.Close()
         MsgBox("끝")
 
