@@ -285,6 +285,7 @@ Partial Public Class ItemGet
     ''' </summary>
     Private Sub xvc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt관리코드.Click
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
+        Try
         conn.Open()
         xru = conn.CreateCommand
 
@@ -307,7 +308,9 @@ Partial Public Class ItemGet
             MsgBox("관리코드 변경", MsgBoxStyle.Information, "확인")
         End If
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
 
 #End Region
@@ -319,6 +322,7 @@ Partial Public Class ItemGet
     ''' </summary>
     Private Sub xvd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt비고.Click
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
+        Try
         conn.Open()
         xru = conn.CreateCommand
 
@@ -336,7 +340,9 @@ Partial Public Class ItemGet
             MsgBox("관리코드 변경", MsgBoxStyle.Information, "확인")
         End If
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
 #End Region
 
@@ -356,6 +362,7 @@ Partial Public Class ItemGet
         Dim i As Integer
 
         path = UTIL.cfgRead("품목", "", "")
+        If path.Length > 0 AndAlso UTIL.drRIGHT(path, 1) <> "\" Then path = path & "\"
         files = UTIL.drSPLIT(lb품목사진.Text, ";", 0, 1000) ' 1000개 사진까지만 지원합니다.
 
         xsy = New ArrayList
@@ -610,6 +617,7 @@ Partial Public Class ItemGet
         If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             xta = UTIL.drSPLIT(UTIL.cfgRead("환경", "", ""), "|", 26, 1000)
         End If
+        dlg.Dispose()
     End Sub
 #End Region
 
