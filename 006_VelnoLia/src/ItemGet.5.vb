@@ -143,6 +143,7 @@ Partial Public Class ItemGet
         ' The connection stays open until the close below, because the category fill, the row fill
         ' and the code-count queries all run on it.
         xrt.Open()
+        Try
         Dim mycmd As OleDbCommand = xrt.CreateCommand
         ' COMBO1
         Dim sql As String = ĈOMBO1
@@ -220,7 +221,9 @@ Partial Public Class ItemGet
                 End With
             End If
         End If
-        xrt.Close()
+        Finally
+            xrt.Close()
+        End Try
         ''실제 자료가 없을 경우 메시지 처리
         If xry.Rows.Count = 0 Then
             MsgBox("데이터가 유효하지 않습니다." & CStr(xrq), MsgBoxStyle.Exclamation, "")
