@@ -205,8 +205,8 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
         xsc = New OleDbDataAdapter("select * from 월별재고 where 년도='" & xrs & "' and 품목코드=" & xrq, xrt)
         xrv = New OleDbCommandBuilder(xsc)
         xsb = New DataTable() : xsc.Fill(xsb)
-        ' If the chosen year has no row, a new row is made with the item code and 0 in every
-        ' column from index 1 on. This row reaches the database only at the next xtt.
+        ' If the chosen year has no row, a new row is made with the item code, 0 in every other
+        ' column from index 1 on, and the chosen year. This row reaches the database only at the next xtt.
         If xsb.Rows.Count = 0 Then
             Dim dr이월 As DataRow, i As Integer
             dr이월 = xsb.NewRow
@@ -214,6 +214,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
             For i = 1 To xsb.Columns.Count - 1
                 dr이월(i) = 0
             Next
+            dr이월("년도") = xrs
             xsb.Rows.Add(dr이월)
         End If
         ' When svFEA_EDIT is 2, the carry-over stock and boxes stay read-only whatever xto set.
