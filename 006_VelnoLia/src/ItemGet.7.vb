@@ -107,6 +107,7 @@ Partial Public Class ItemGet
             t.Text = fn
             t.ShowDialog()
         End If
+        t.Dispose()
     End Sub
 
     ''' <summary>
@@ -449,7 +450,7 @@ Partial Public Class ItemGet
     End Sub
 
     ''' <summary>
-    ''' A setting of 1 switches TB품명 to Hangul input and 2 to Alpha. Any other value leaves the
+    ''' A setting of 1 switches the focused box to Hangul input and 2 to Alpha. Any other value leaves the
     ''' current input mode.
     ''' </summary>
     Private Sub GotFocus_품명等(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
@@ -458,9 +459,9 @@ Partial Public Class ItemGet
 
         Dim a As String = cfgRead("환경", "품명규격입력기본한글영문", "")
         If a = CStr(1) Then
-            TB품명.ImeMode = Windows.Forms.ImeMode.Hangul
+            DirectCast(sender, TextBox).ImeMode = Windows.Forms.ImeMode.Hangul
         ElseIf a = CStr(2) Then
-            TB품명.ImeMode = Windows.Forms.ImeMode.Alpha
+            DirectCast(sender, TextBox).ImeMode = Windows.Forms.ImeMode.Alpha
         End If
     End Sub
 
