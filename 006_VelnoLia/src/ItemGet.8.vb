@@ -237,7 +237,7 @@ Partial Public Class ItemGet
             If File.Exists(XDIR & "") Then
                 File.Delete(XDIR & "")
             End If
-            upDownProc = System.Diagnostics.Process.Start(temp작업경로, temp암호화)
+            upDownProc = New Process With {.StartInfo = New ProcessStartInfo(temp작업경로, temp암호화)}
             upDownProc.Start()
             tm클라우드체커.Enabled = True
         Else
@@ -310,7 +310,7 @@ Partial Public Class ItemGet
         Dim session_barcode As Int32
         Dim Dbarcode As Int32
         Dim mySubsStr As String = cfgRead(_박스바코드, "", "").Trim
-        Dim mySubsLength As Int32 = cfgRead(_바코드, "", "").Trim.Length
+        Dim mySubsLength As Int32 = cfgRead(_박스바코드, "", "").Trim.Length
 
         session_barcode = Convert.ToInt32(cfg숫자(_바코드, _숫자, ""))
         Dbarcode = IntIF(session_barcode < 6 Or session_barcode > 13, 6, session_barcode)
