@@ -204,16 +204,19 @@ Partial Public Class ItemGet
         Dim xx() As String = ITEMEDIT(0, tb박스품목검색.Text, "", False, False, False, False, 0, "") : If xx(0) > 0 Then lb박스품목내부코드.Text = drSTR(xx(0), 6) & "¶" & xx(1) Else lb박스품목내부코드.Text = "없음"
         Dim nnNewxrq As Integer = drVAL(lb박스품목내부코드.Text, True)
         Dim oleDBCN As New OleDb.OleDbConnection(config.ConnStr) : oleDBCN.Open() : Dim cmMain As OleDb.OleDbCommand = oleDBCN.CreateCommand
+        Try
         ' The delete is keyed on the previously shown code and runs only when that code is
         ' positive.
-        If nnCurxrq > 0 Then cmMain.CommandText = "DELETE FROM TB_품목포함구성 WHERE 내부코드=" & nnCurxrq : cmMain.ExecuteNonQuery()
+        If nnCurxrq > 0 Then cmMain.CommandText = "DELETE FROM TB_품목포함구성 WHERE 내부코드=" & xrq & " AND 구성품목=" & nnCurxrq : cmMain.ExecuteNonQuery()
         If nnNewxrq > 0 Then
             ' The new row pairs xrq with the newly chosen code and is inserted only when that code
             ' is positive.
-            cmMain.CommandText = "INSERT INTO TB_품목포함구성 (내부코드, 구성품목) VALUES (" & xrq & "," & nnNewxrq
+            cmMain.CommandText = "INSERT INTO TB_품목포함구성 (내부코드, 구성품목) VALUES (" & xrq & "," & nnNewxrq & ")"
             cmMain.ExecuteNonQuery()
         End If
-        oleDBCN.Close()
+        Finally
+            oleDBCN.Close()
+        End Try
     End Sub
     Private Sub tb박스품목검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb박스품목검색.KeyUp
         If e.KeyCode = Keys.Enter Then
