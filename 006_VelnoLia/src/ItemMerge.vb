@@ -600,9 +600,9 @@ Public Class ItemMerge
         Next Ci
 
 
-        ' New-record mode requires the name column. Overwrite mode requires 거래처관리번호 instead, and
-        ' because that header also sets 메모선택, overwrite rows always take the 메모선택 branch when
-        ' fields are written below.
+        ' New-record mode requires the name column. Overwrite mode requires 거래처관리번호 instead; that
+        ' header also sets 메모선택, but overwrite rows take the overwrite branch when fields are
+        ' written below.
         If rd코드동일거래처덮어쓰기.Checked = False And 선두줄 = False Then
             MsgBox(FIELDNAME & "은 필수필드 입니다.")
 
@@ -646,6 +646,7 @@ Public Class ItemMerge
         CONN = New OleDbConnection(config.ConnStr)
 
         CONN.Open()
+        Try
         Dim CMD As OleDbCommand = CONN.CreateCommand
 
         Dim DA As OleDbDataAdapter
@@ -828,7 +829,7 @@ Public Class ItemMerge
                             ' config.a확장단가JW are folded into that column by MainUt.swap출고JS가
                             ' instead.
                             If FFF <> "부가정보(값당)" Then
-                                If 메모선택 Then
+                                If 메모선택 AndAlso Not rd코드동일거래처덮어쓰기.Checked Then
 
                                     ' For every layout column the record is fetched again by
                                     ' 빈행식별코드 = bun, one field is set, and the record is written
@@ -1002,8 +1003,8 @@ Public Class ItemMerge
                         Next idxC
 
 
-                        ' Overwrite and memo rows were already written field by field; only plain
-                        ' add rows are appended to DT for the single bulk update.
+                        ' Overwrite rows were already changed in DT through DV and memo rows written
+                        ' field by field; only plain add rows are appended to DT for the single bulk update.
                         If rd코드동일거래처덮어쓰기.Checked Then
                             Continue For
                         End If
@@ -1218,7 +1219,7 @@ Public Class ItemMerge
                     ' A branch row is written only when 거래처관리번호, 추가항목1 or 추가항목2 was in the layout.
                     ' A new one is keyed on the code, with 본사지점 1, the selected branch code, and
                     ' rate and tax fields set to 0.
-                    If WORK = "아이템변환" AndAlso (거래처관리번호선택 Or cfgFPHANG2선택 Or cfgFPHANG1선택) Then
+                    If WORK = "아이템변환" AndAlso cb지점.SelectedIndex > -1 AndAlso (거래처관리번호선택 Or cfgFPHANG2선택 Or cfgFPHANG1선택) Then
                         DVIDX = DV2.Find(NAMECODE)
                         If DVIDX = -1 Then
                             DR1 = DT2.NewRow
@@ -1257,7 +1258,7 @@ Public Class ItemMerge
             Try
                 DA1.Update(DT1)
 
-                If WORK = "아이템변환" AndAlso (거래처관리번호선택 Or cfgFPHANG2선택 Or cfgFPHANG1선택) Then
+                If WORK = "아이템변환" AndAlso cb지점.SelectedIndex > -1 AndAlso (거래처관리번호선택 Or cfgFPHANG2선택 Or cfgFPHANG1선택) Then
                     DA2.Update(DT2)
                 End If
 
@@ -1276,6 +1277,10 @@ Public Class ItemMerge
         ' subtracted.
         MsgBox(cnt & "건 " & WORK & " 완료 !")
         Me.Cursor = Cursors.Arrow
+        Finally
+            CONN.Close()
+            Me.Cursor = Cursors.Arrow
+        End Try
 
     End Sub
 
@@ -1328,6 +1333,7 @@ Public Class ItemMerge
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Throw
             End Try
         End If
 
