@@ -4,7 +4,7 @@ Partial Module ItemUT
     ''' Rebuilds one item's month figures in every warehouse table whose OUTARR entry is
     ''' positive. It loads or creates each table's row, zeroes the month column and adds in the
     ''' vouchers read for strBEFOREDATE. It then recomputes the balance and saves only the
-    ''' tables that changed. The only return value is True.
+    ''' tables that changed. It returns True, or False when a warehouse table cannot be read.
     ''' </summary>
     Private Function Insert이전전표수량(strBEFOREDATE As String, Now품목코드 As Integer) As Boolean
         Dim CON As New System.Data.OleDb.OleDbConnection(ConnStr)
@@ -30,6 +30,7 @@ Partial Module ItemUT
 
         strYM = SUBS(strBEFOREDATE, 4, 2)
         CON.Open()
+        Try
 
         For i = 1 To xxJIEA
             If OUTARR(i) > 0 Then
@@ -43,11 +44,12 @@ Partial Module ItemUT
 
                 DTSTK(i) = New DataTable()
                 Try
-                    ' If the fill fails, the message is shown and the table stays empty, so
-                    ' the code below creates a fresh zeroed row for it.
+                    ' If the fill fails, the message is shown and the function returns False
+                    ' without saving any table.
                     DA(i).Fill(DTSTK(i))
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                    Return False
                 End Try
 
                 DVSTK(i) = New DataView(DTSTK(i))
@@ -206,7 +208,9 @@ Partial Module ItemUT
                 DA(i).Update(DTSTK(i))
             End If
         Next
-        CON.Close()
+        Finally
+            CON.Close()
+        End Try
 
         Return True
     End Function
