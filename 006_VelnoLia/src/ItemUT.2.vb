@@ -57,7 +57,7 @@ Partial Module ItemUT
             Next c지점코드1
         End If
         If b단일품목범위조회 Then
-            Q = Q & vbLf & "		Right JOIN (SELECT * FROM 품목  WHERE PRCODE > '" & c품목범위시작.Replace("'", "''") & "') Z " '줄간격:절대주의(속도2배향상)
+            Q = Q & vbLf & "		Right JOIN (SELECT * FROM 품목  WHERE PRCODE = '" & c품목범위시작.Replace("'", "''") & "') Z " '줄간격:절대주의(속도2배향상)
         Else
             Q = Q & vbLf & "		Right JOIN (SELECT * FROM 품목 ) Z " '줄간격:절대주의(속도2배향상)
         End If
@@ -95,7 +95,7 @@ Partial Module ItemUT
         Q = Q & "FROM 품목 " & vbLf
 
         If b단일품목범위조회 Then
-            Q = Q & "WHERE Z.PRCODE > '" & c품목범위시작.Replace("'", "''") & "' " & vbLf
+            Q = Q & "WHERE Z.PRCODE = '" & c품목범위시작.Replace("'", "''") & "' " & vbLf
         Else
             Q = Q & "WHERE 1=1 " & vbLf
         End If
@@ -114,16 +114,16 @@ Partial Module ItemUT
         Q = Q & "GROUP BY Z.PRCODE " & vbLf
         Q = Q & "HAVING 1=1 " & vbLf
         If b단일품목범위조회 Then
-            Q = Q & "AND Z.PRCODE > '" & c품목범위시작.Replace("'", "''") & "' " & vbLf
+            Q = Q & "AND Z.PRCODE = '" & c품목범위시작.Replace("'", "''") & "' " & vbLf
         Else
             Q = Q & "AND Z.PRCODE <> '' " & vbLf
         End If
         Q = Q & "			AND " & vbLf
-        Q = Q & "			Z.PRCODE like '" & c최소품목코드 & "_' " & vbLf
+        Q = Q & "			Z.PRCODE >= '" & c최소품목코드.Replace("'", "''") & "' " & vbLf
         If b단일품목범위조회 Then
             Q = Q & "ORDER BY Z.PRCODE" & vbLf
         Else
-            Q = Q & c최대품목코드
+            Q = Q & "			AND Z.PRCODE <= '" & c최대품목코드.Replace("'", "''") & "' " & vbLf
             If b최근매입일기준정렬 Then
                 Q = Q & "	ORDER BY 최근매입일자 DESC" & vbLf
             End If
@@ -248,7 +248,7 @@ Partial Module ItemUT
             cPIC = drVAL(PIC, True)
 
             If nDotPosition > 0 Then
-                PIC = SUBS(oDr.xxPICEA, nDotPosition + 1, 10000000)
+                PIC = SUBS(oDr.xxPICPR, nDotPosition + 1, 10000000)
                 cPIC = cPIC / (10 ^ PIC.Length)
             End If
 
@@ -257,7 +257,7 @@ Partial Module ItemUT
         nEnd = drAT("EA", c패턴, True)
         If nStart > 0 Then
             EA = SUBS(c주문바코드, nStart, nEnd - nStart + 1)
-            Dim nDotPosition = drAT("GUMG", oDr.xxPICGUM, True)
+            Dim nDotPosition = drAT("PICEA", oDr.xxPICEA, True)
             cEA = drVAL(EA, True)
 
             If nDotPosition > 0 Then
