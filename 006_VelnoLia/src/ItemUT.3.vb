@@ -59,18 +59,18 @@ Partial Module ItemUT
         n시작 = drAT("P:", c패턴, False) : n끝 = drAT("P:", c패턴, True)
         If n시작 > 0 Then
             c상품코드 = SUBS(c주문바코드, n시작, n끝 - n시작 + 1)
-            ' When config.xxPICPR contains ".", the length of the text that config.xxPICEA holds
+            ' When config.xxPICPR contains ".", the length of the text that config.xxPICPR holds
             ' after that position sets the decimal places: with 3 characters, 1250 becomes 1.25.
             Dim n위치 As Integer : n위치 = drAT(".", config.xxPICPR, True)
-            매수 = CDec(drVAL(c상품코드, True)) : If n위치 > 0 Then c상품코드 = SUBS(config.xxPICEA, n위치 + 1, 10000000) : 매수 = 매수 / (10 ^ c상품코드.Length)
+            매수 = CDec(drVAL(c상품코드, True)) : If n위치 > 0 Then c상품코드 = SUBS(config.xxPICPR, n위치 + 1, 10000000) : 매수 = 매수 / (10 ^ c상품코드.Length)
         End If
 
         n시작 = drAT("C:", c패턴, False) : n끝 = drAT("C:", c패턴, True)
         If n시작 > 0 Then
             c상당금액 = SUBS(c주문바코드, n시작, n끝 - n시작 + 1)
-            ' The quantity is scaled the same way, with the position taken from config.xxPICGUM.
+            ' The quantity is scaled likewise, with the position and the decimal places taken from config.xxPICGUM.
             Dim n위치 As Integer : n위치 = drAT(".", config.xxPICGUM, True)
-            n수량 = CDec(drVAL(c상당금액, True)) : If (n위치 > 0) Then c상당금액 = SUBS(config.xxPICEA, n위치 + 1, 10000000) : n수량 = n수량 / (10 ^ c상당금액.Length)
+            n수량 = CDec(drVAL(c상당금액, True)) : If (n위치 > 0) Then c상당금액 = SUBS(config.xxPICGUM, n위치 + 1, 10000000) : n수량 = n수량 / (10 ^ c상당금액.Length)
         End If
 
         n시작 = drAT("T:", c패턴.ToUpper(), False) : n끝 = drAT("T:", c패턴, True)
