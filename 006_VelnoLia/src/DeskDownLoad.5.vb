@@ -90,7 +90,7 @@ Partial Public Class DeskDownLoad
                 Else
                     ls_sql = "select * from myung where len(m_name)>0 and m_kind in ('" & ls_chkGroup & "')"
                 End If
-                util.cfg("LastTodayGroupADD", util.DTOC(config.x서버시계, False, 0) & ":" & util.drLEFT(VB.Format(config.x서버시계, "hh:mm:ss"), 5))
+                util.cfg("LastTodayGroupADD", util.DTOC(config.x서버시계, False, 0) & ":" & util.drLEFT(VB.Format(config.x서버시계, "HH:mm:ss"), 5))
 
             Case 7
                 ls_sql = "select * from myung where len(m_name)>0 and datepart('ww',m_indate)=datepart('ww',date()) "

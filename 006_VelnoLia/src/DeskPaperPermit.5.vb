@@ -100,8 +100,8 @@ Partial Public Class DeskPaperPermit
                         objDR("PrintSchYn") = _bank & "  " & util.DTOC(config.x서버시계, False, 0)
                     End If
                     ' gubun is overwritten, not appended, with the clerk name and the x가상시계 time
-                    ' as hh:mm:ss.
-                    objDR("gubun") = config.xJIGWON명 & "  " & Format(config.x가상시계, "hh:mm:ss")
+                    ' as HH:mm:ss.
+                    objDR("gubun") = config.xJIGWON명 & "  " & Format(config.x가상시계, "HH:mm:ss")
                     sqlDa.Update(dtSource)
                     objDR = Nothing
                 End If
@@ -210,7 +210,7 @@ Partial Public Class DeskPaperPermit
                 Else
                     objDR("PrintSchYn") = _bank & "  " & util.DTOC(config.x서버시계, False, 0)
                 End If
-                objDR("gubun") = config.xJIGWON명 & "  " & Format(config.x가상시계, "hh:mm:ss")
+                objDR("gubun") = config.xJIGWON명 & "  " & Format(config.x가상시계, "HH:mm:ss")
                 sqlDa.Update(dtSource)
                 ' The download runs only when a VOUCH row was found and updated.
                 CDBdownload()

@@ -18,7 +18,7 @@ Partial Public Class XMEMO
         Dim p최종수정시간 As String = ""
         ' Joins the server-clock date from DTOC4 with the first five characters of the time, so
         ' 09:41:27 becomes "09:41".
-        p최종수정시간 = DTOC4(x서버시계, False) & "-" & drLEFT(Format(x서버시계, "hh:mm:ss"), 5)
+        p최종수정시간 = DTOC4(x서버시계, False) & "-" & drLEFT(Format(x서버시계, "HH:mm:ss"), 5)
 
         Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(ConnStr)
         Dim str_profile As String = ""
