@@ -185,4 +185,39 @@ Public Class Open1Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The notice-condition dialog as the staff board's 공지발송 button opens it (modal, with the post's condition, taking
+    ''' the condition back however it closes): the choices confirmed in it come back when the board opens it again with
+    ''' the condition it returned.
+    ''' </summary>
+    <Fact>
+    Public Sub 공지조건창이_고른_조건을_다시_열어도_보인다()
+        ProgramStart.LogIn()
+        Try
+            Dim dlg As New GongJiCFG
+            dlg.p공지조건 = ""
+            ProgramStart.Answering(Function(f) f Is dlg, Sub(f)
+                                                             dlg.cb지점처리.SelectedIndex = 2
+                                                             dlg.cb재고금액평가.SelectedIndex = 3
+                                                             dlg.bt확인.PerformClick()
+                                                         End Sub, Sub() dlg.ShowDialog())
+            Dim 조건 As String = dlg.p공지조건
+            dlg.Dispose()
+            Dim again As New GongJiCFG
+            again.p공지조건 = 조건
+            Dim 지점처리, 재고금액평가 As Integer
+            ProgramStart.Answering(Function(f) f Is again, Sub(f)
+                                                               지점처리 = again.cb지점처리.SelectedIndex
+                                                               재고금액평가 = again.cb재고금액평가.SelectedIndex
+                                                               again.Close()
+                                                           End Sub, Sub() again.ShowDialog())
+            again.Dispose()
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal(2, 지점처리)
+            Assert.Equal(3, 재고금액평가)
+        Finally
+            ProgramStart.LogOut()
+        End Try
+    End Sub
+
 End Class
