@@ -398,6 +398,7 @@ Public Class GurBeltevex
 
         Dim DT_GURAN As DataTable = New DataTable
         cn.Open()
+        Try
         cmd = New OleDbDataAdapter( _
              "SELECT A.code, A.name, A.chief, A.gub, A.saup, A.jumin, juso, A.pnum, A.fnum, A.gjum, " _
              + "  A.danga, A.weight, A.jaego, A.mai, A.mae, A.jun, A.gitvat, A.gitvap, A.gasa, A.gom, A.kind, A.numkey, A.email, A.id, A.bigo," _
@@ -420,14 +421,13 @@ Public Class GurBeltevex
             For i As Integer = libYYYY1 To libYYYY2
                 cmd = New OleDbDataAdapter( _
                        "SELECT A.gurcode AS code, A.ID, A.juk AS kindFR, A.gurcode2 AS gcodeFR, A.ILDATE, A.pangub, A.ilgub AS ilgubFR, SUM(A.am41-A.am42-A.am51) AS amt, SUM(A.qty41-A.qty42-A.qty51) AS qtyFR " _
-                                              + " FROM [" & cYY(i) & "DAY] A WHERE AM_code = 7  GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub",
+                                              + " FROM [" & cYY(i) & "DAY] A WHERE AM_code = 7 AND A.ILDATE BETWEEN '" & lfrDATE & "' AND '" & ltoDATE & "' GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub",
                                             cn)
                 Try
                     cmd.Fill(DT_SKIP)
                 Catch ex As Exception
                     '포커스 꺼주기 + wait off
                     Me.Cursor = Cursors.Arrow
-                    cn.Close()
                     Call ControlEnable(False)
                     MsgBox(ex.Message)
                     Exit Sub
@@ -445,7 +445,6 @@ Public Class GurBeltevex
                 Catch ex As Exception
                     '포커스 꺼주기 + wait off
                     Me.Cursor = Cursors.Arrow
-                    cn.Close()
                     Call ControlEnable(False)
                     MsgBox(ex.Message)
                     Exit Sub
@@ -468,8 +467,8 @@ Public Class GurBeltevex
 
             row = row + 1
             newFORM.fpS.Cells(row, newFORM.pos("__code", True)).Text = DV_GURAN.Item(i).Item("code")
-            newFORM.fpS.Cells(row, newFORM.pos("__name", True)).Text = DV_GURAN.Item(i).Item("name")
-            newFORM.fpS.Cells(row, newFORM.pos("__chief", True)).Text = DV_GURAN.Item(i).Item("chief")
+            newFORM.fpS.Cells(row, newFORM.pos("__name", True)).Text = NullToStr(DV_GURAN.Item(i).Item("name"))
+            newFORM.fpS.Cells(row, newFORM.pos("__chief", True)).Text = NullToStr(DV_GURAN.Item(i).Item("chief"))
             newFORM.fpS.Cells(row, newFORM.pos("__saup", True)).Text = NullToStr(DV_GURAN.Item(i).Item("saup"))
             newFORM.fpS.Cells(row, newFORM.pos("__fnum", True)).Text = NullToStr(DV_GURAN.Item(i).Item("fnum"))
             newFORM.fpS.Cells(row, newFORM.pos("__juso", True)).Text = SUBS(GURSTR(DV_GURAN.Item(i).Item("gub")), 6, 10000000)
@@ -492,7 +491,6 @@ Public Class GurBeltevex
         Next 'fp RowLoop
 
         If newFORM.fpS.RowCount = 0 Then
-            cn.Close()
             Me.Cursor = Cursors.Arrow
             Call ControlEnable(False)
             SIGN("",
@@ -684,6 +682,9 @@ Public Class GurBeltevex
 
         newFORM.P합계출력(newFORM.fpS, 0)
         Me.loadFIN = True
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Private Sub GET_SKIP(ByVal cn As OleDbConnection)
