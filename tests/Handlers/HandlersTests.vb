@@ -283,4 +283,20 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Saving the remarks of a customer whose row is not in CUSTOMER shows the message and closes the remarks
+    ''' window with Cancel, not OK: nothing was saved, so the caller must not take the remarks as stored.
+    ''' </summary>
+    <Fact>
+    Public Sub 거래처비고_저장은_거래처가_없으면_취소로_닫힌다()
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE CUSTOMER (customer_code INTEGER PRIMARY KEY, basic_add_info MEMO, extra_add_info MEMO)")
+        Dim seen As Integer = ProgramStart.Messages.Count
+        Using f As New GuraeBigo With {.p거래처코드 = 4711}
+            f.tb기본사항비고.Text = "월말 결제"
+            Raise(f.bt저장, "OnClick", EventArgs.Empty)
+            Assert.Contains(ProgramStart.Messages.Skip(seen), Function(m) m.Contains("기본사항에 핵심자료가 없습니다."))
+            Assert.Equal(DialogResult.Cancel, f.DialogResult)
+        End Using
+    End Sub
+
 End Class
