@@ -469,9 +469,12 @@ Partial Public Class ILMAIN
         If MsgBox("전표를 다시 읽으시겠습니까?", MsgBoxStyle.YesNo, "다시읽기") = MsgBoxResult.No Then Exit Sub
         wlk = False
         Dim cn As New OleDb.OleDbConnection(config.ConnStr)
-        cn.Open()
-        wpo(cn, "") : wnj(cn, True)
-        cn.Close()
+        Try
+            cn.Open()
+            wpo(cn, "") : wnj(cn, True)
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -482,9 +485,12 @@ Partial Public Class ILMAIN
         Dim n As Integer = woe(fpS.ActiveRowIndex)
         fpS.AddRows(L1(n), 2)
         Dim cn As New OleDb.OleDbConnection(config.ConnStr)
-        cn.Open()
-        wno(cn, n, -1, False)
-        cn.Close()
+        Try
+            cn.Open()
+            wno(cn, n, -1, False)
+        Finally
+            cn.Close()
+        End Try
         wlk = True
         woi(n)
     End Sub
