@@ -119,6 +119,7 @@ Partial Public Class ILMAIN
         Dim str거래처약칭 As String = ""
         Dim lng거래처키 As Integer, lng전표번호 As Integer
         Dim conn As New OleDbConnection(ConnStr) : conn.Open()
+        Try
 
         ' wmk is True only while this handler restores the index itself, so that nested change
         ' skips the checks.
@@ -186,7 +187,9 @@ Partial Public Class ILMAIN
         Else
             wlu = True
         End If
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
 
     ''' <summary>
