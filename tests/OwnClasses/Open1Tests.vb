@@ -220,4 +220,27 @@ Public Class Open1Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The branch stock of an item (ITEMGT2), opened as ItemGet's 지점처리 button opens it (modal, item and year set):
+    ''' its Load builds the grid's table without an exception, and with no branch chosen the dialog closes itself.
+    ''' </summary>
+    <Fact>
+    Public Sub 지점재고창이_예외없이_열리고_지점이_없으면_스스로_닫힌다()
+        ProgramStart.LogIn()
+        Dim frm As New ITEMGT2
+        Try
+            frm.pWORK = "수정"
+            frm.p품목코드 = 1
+            frm.c품명 = "품목"
+            frm.c규격 = ""
+            frm.pYY = CStr(config.x가상시계.Year)
+            ProgramStart.Answering(Function(f) f Is frm, Sub(f) f.Close(), Sub() frm.ShowDialog())
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.IsType(Of DataTable)(frm.fpS.DataSource)
+        Finally
+            frm.Dispose()
+            ProgramStart.LogOut()
+        End Try
+    End Sub
+
 End Class
