@@ -122,9 +122,9 @@ Partial Public Class ITEMWON
         ' was.
         Select Case cfgFHAN_ON2
             Case 1
-                Me.tb품명.ImeMode = Windows.Forms.ImeMode.Hangul
+                CType(sender, Control).ImeMode = Windows.Forms.ImeMode.Hangul
             Case 2
-                Me.tb품명.ImeMode = Windows.Forms.ImeMode.Alpha
+                CType(sender, Control).ImeMode = Windows.Forms.ImeMode.Alpha
         End Select
     End Sub
 
@@ -140,6 +140,7 @@ Partial Public Class ITEMWON
         Dim fm As frm양식변경 = New frm양식변경(46)
         ' ShowDialog blocks this form until the layout dialog closes.
         fm.ShowDialog()
+        fm.Dispose()
 
 
     End Sub
