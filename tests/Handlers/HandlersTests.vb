@@ -299,4 +299,23 @@ Public Class HandlersTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' InGSonig: once an amount is typed and the amount box is left, a click on the note box (neither box carries a
+    ''' Tag) goes on without an error, and a second click there does too.
+    ''' </summary>
+    <Fact>
+    Public Sub InGSonig_금액을_떠난뒤_비고를_눌러도_계속된다()
+        Dim f As New InGSonig
+        Try
+            f.Show()
+            f.tb금액.Text = "1,000"
+            Raise(f.tb금액, "OnLostFocus", EventArgs.Empty)
+            Raise(f.tb비고, "OnClick", EventArgs.Empty)
+            Raise(f.tb비고, "OnClick", EventArgs.Empty)
+            Assert.True(f.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
