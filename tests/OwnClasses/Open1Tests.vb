@@ -243,4 +243,32 @@ Public Class Open1Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The setup's install help window, opened as the setup's help button opens it, on a host list that holds no open
+    ''' entry: the list stays empty, and its view button, still enabled, opens nothing instead of reading row -1.
+    ''' </summary>
+    <Fact>
+    Public Sub 설치도움말창은_열린_항목이_없으면_보기를_눌러도_오류없이_남는다()
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE support_list (cid int, support_name nvarchar(50), open_state nvarchar(10), state_index int, support_index int, setup_manager nvarchar(20), cat nvarchar(20))")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO support_list VALUES (7, '닫힌 안내', 'close', 1, 1, 'A', 'B')")
+        Dim host As String = config.HostConnStr
+        config.HostConnStr = ProgramStart.Database
+        Dim f As New HelpInstall
+        Try
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal(0, f.cb자주사용.Items.Count)
+            Assert.True(f.bt세부내용보기.Enabled)
+            f.bt세부내용보기.PerformClick()
+            Application.DoEvents()
+            Assert.True(f.Visible)
+            Assert.False(Application.OpenForms.OfType(Of QNAhelp).Any())
+        Finally
+            config.HostConnStr = host
+            f.Close()
+            f.Dispose()
+            ProgramStart.Run(ProgramStart.Database, "DROP TABLE support_list")
+        End Try
+    End Sub
+
 End Class
