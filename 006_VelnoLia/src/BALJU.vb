@@ -136,6 +136,7 @@ Public Class BALJU
     Private Sub bt양식변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim frm양식변경 As New frm양식변경(IIf(WORK = 1, 6, 15))
         frm양식변경.ShowDialog()
+        frm양식변경.Dispose()
     End Sub
     Private Sub dt발주1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dt발주1.ValueChanged
         If dt발주1.Value > dt발주2.Value Then dt발주2.Value = dt발주1.Value

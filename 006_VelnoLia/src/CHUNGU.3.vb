@@ -192,6 +192,7 @@ Partial Public Class CHUNGU
     Private Sub bt양식변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim frm양식변경 As frm양식변경 = New frm양식변경(16)
         frm양식변경.ShowDialog()
+        frm양식변경.Dispose()
     End Sub
 
 

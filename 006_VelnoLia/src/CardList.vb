@@ -682,6 +682,7 @@ Public Class CardList
     Private Sub bt양식변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim Form = New frm양식변경(52)
         Form.ShowDialog()
+        Form.Dispose()
     End Sub
 
     ''' <summary>

@@ -68,6 +68,7 @@ Partial Public Class GURDAY
         ' IIf picks 7 for the sales form and 9 otherwise.
         Dim dlgSearch As New frm양식변경(IIf(WORK = "매출", 7, 9))
         dlgSearch.ShowDialog()
+        dlgSearch.Dispose()
     End Sub
 
     Private Sub bt출력대분류_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt출력대분류.Click

@@ -193,9 +193,9 @@ Partial Public Class GURMAN
     End Sub
     Private Sub vay(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt양식변경.Click
         Select Case uor
-            Case 1 : Dim c As New frm양식변경(37) : c.ShowDialog()
-            Case 4 : Dim d As New frm양식변경(38) : d.ShowDialog()
-            Case 6 : Dim h As New frm양식변경(39) : h.ShowDialog()
+            Case 1 : Dim c As New frm양식변경(37) : c.ShowDialog() : c.Dispose()
+            Case 4 : Dim d As New frm양식변경(38) : d.ShowDialog() : d.Dispose()
+            Case 6 : Dim h As New frm양식변경(39) : h.ShowDialog() : h.Dispose()
         End Select
     End Sub
     ''' <summary>

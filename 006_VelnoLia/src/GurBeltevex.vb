@@ -751,6 +751,7 @@ Public Class GurBeltevex
         Dim newfrm As frm양식변경
         newfrm = New frm양식변경(44)
         newfrm.ShowDialog()
+        newfrm.Dispose()
     End Sub
 
 End Class

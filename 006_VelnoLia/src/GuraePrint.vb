@@ -352,6 +352,7 @@ Public Class GuraePrint
     Private Sub bt양식변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim Dialog As New frm양식변경(MenuID)
         Dialog.ShowDialog()
+        Dialog.Dispose()
     End Sub
 
     Private Sub tb_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb거래처끝범위.KeyUp, tb거래처시작범위.KeyUp

@@ -489,6 +489,7 @@ Partial Public Class ILGEPR
     Private Sub bt매출이익양식변경_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt매출이익양식변경.Click
         Dim frm양식변경 As New frm양식변경(17)
         frm양식변경.ShowDialog()
+        frm양식변경.Dispose()
     End Sub
 
     ''' <summary>

@@ -546,5 +546,6 @@ Public Class ITEMJEGO
     Private Sub bt양식변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim frm변경 As New frm양식변경(InvKind)
         frm변경.ShowDialog()
+        frm변경.Dispose()
     End Sub
 End Class

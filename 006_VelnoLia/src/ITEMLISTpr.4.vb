@@ -27,6 +27,7 @@ Partial Public Class ITEMLISTpr
     Private Sub bt양식변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim frmJ As New frm양식변경(milStart)
         frmJ.ShowDialog()
+        frmJ.Dispose()
     End Sub
 
     Private Sub bt출력대분류_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt출력대분류.Click

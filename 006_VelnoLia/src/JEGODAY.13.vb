@@ -146,6 +146,7 @@ Partial Public Class JEGODAY
         ' The dialog is shown modally with 48, and nothing is read back from it afterwards.
         Dim A = New frm양식변경(48)
         A.ShowDialog()
+        A.Dispose()
     End Sub
 
 

@@ -438,6 +438,7 @@ Partial Public Class JEGOINQR
             Call spread한행씩열폭적용(False)
             Call spreadDesign()
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub ctm확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm확인.Click

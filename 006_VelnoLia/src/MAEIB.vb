@@ -581,6 +581,7 @@ Public Class MAEIB
         Dim dlg As frm양식변경
         dlg = New frm양식변경(49)
         dlg.ShowDialog()
+        dlg.Dispose()
     End Sub
 
 End Class

@@ -151,6 +151,7 @@ Partial Public Class MISULIST
 		' re-reads the caption through util.cfgRead.
 		Dim frm = New frm양식변경(양식번호(Me.cb양식.SelectedIndex))
 		frm.ShowDialog()
+		frm.Dispose()
 		cb양식_SelectedIndexChanged(eventSender, eventArgs)
 	End Sub
 

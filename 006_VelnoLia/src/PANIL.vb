@@ -872,6 +872,7 @@ Public Class PANIL
 	Private Sub bt양식변경_Click(ByVal 보내는側 As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim C As New frm양식변경(IntIF(WORK = "판매일보", 10, 11))
         C.ShowDialog()
+        C.Dispose()
     End Sub
 
 	Private Sub PANIL_KeyUp(ByVal 보내는側 As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp

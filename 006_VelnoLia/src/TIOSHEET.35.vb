@@ -372,6 +372,7 @@ Partial Public Class TIOSHEET
                 OilUtil.F단위컬럼레코드(i)
             Next
         End If
+        owin.Dispose()
     End Sub
 
     ''' <summary>

@@ -415,12 +415,14 @@ Public Class Tio거래표
         Dim f출력양식변경 As frm양식변경
         f출력양식변경 = New frm양식변경(24)
         f출력양식변경.ShowDialog()
+        f출력양식변경.Dispose()
     End Sub
 
     Private Sub bt양식변경품목란_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경품목란.Click
         Dim f출력양식변경 As frm양식변경
         f출력양식변경 = New frm양식변경(22)
         f출력양식변경.ShowDialog()
+        f출력양식변경.Dispose()
     End Sub
 
     ''' <summary>

@@ -257,6 +257,7 @@ Partial Public Class Tio전표찾기
             ' Searches again to refill the rebuilt layout.
             FFF검색()
         End If
+        f.Dispose()
     End Sub
 
     Private Sub ctm날짜거래처사원변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm날짜거래처사원변경.Click

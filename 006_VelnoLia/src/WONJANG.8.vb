@@ -232,6 +232,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
 
         Dim xJob As New frm양식변경(formNo)
         xJob.ShowDialog()
+        xJob.Dispose()
     End Sub
 
     ''' <summary>
