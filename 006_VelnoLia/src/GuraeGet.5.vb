@@ -100,12 +100,13 @@ arrstr담기기:
         dial.pWORK = teb
         dial.WORK = "GURA연간거래"
         dial.ShowDialog()
+        dial.Dispose()
         Cursor = Cursors.Arrow
     End Sub
     '______________________________________________________________TAB4 기타사항
     Private Sub bt기타_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt기타.Click
         ' GuraeGet2 gets the record tdy and the current trade name. Its controls are read back
-        ' after it closes, which works because a form closed from ShowDialog is not disposed.
+        ' after it closes, which works because ShowDialog does not dispose it; it is disposed after.
         Dim dial As New GuraeGet2
         dial.c코드 = tec
         dial.c이름 = tb상호.Text
@@ -116,6 +117,7 @@ arrstr담기기:
         ' cb사원고정's text through SUBS and drVAL.
         tem = dial.cb지점.SelectedIndex
         ten = CInt(drVAL(SUBS(dial.cb사원고정.Text, 51, 10000000), True))
+        dial.Dispose()
     End Sub
     Private Sub tb이메일_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb이메일.GotFocus
         ' The form's IME mode is saved in tek before it is forced to Alpha. LostFocus restores it
@@ -363,6 +365,7 @@ tb비고4.KeyUp
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tfb(sender, e)
         End If
+        dial.Dispose()
         Cursor = Cursors.Arrow
     End Sub
 
@@ -374,6 +377,7 @@ tb비고4.KeyUp
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tfb(sender, e)
         End If
+        dial.Dispose()
         Cursor = Cursors.Arrow
     End Sub
 
@@ -385,6 +389,7 @@ tb비고4.KeyUp
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tfb(sender, e)
         End If
+        dial.Dispose()
         Cursor = Cursors.Arrow
     End Sub
     Private Sub ctm거래관리카드팝업_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm거래관리카드팝업.Click
@@ -394,6 +399,7 @@ tb비고4.KeyUp
             dial5.pWORK = teb
             dial5.dt거래처 = tdy
             dial5.ShowDialog()
+            dial5.Dispose()
         End If
     End Sub
 
@@ -459,6 +465,7 @@ tb비고4.KeyUp
             tb색상지정.BackColor = ColorTranslator.FromHtml(strARR(0))
             tb색상지정.ForeColor = ColorTranslator.FromHtml(strARR(1))
         End If
+        Dial.Dispose()
     End Sub
     Private Sub bt담당_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt담당.Click
         ' tgp runs before the recent-search menu is shown.
