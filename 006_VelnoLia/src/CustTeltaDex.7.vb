@@ -329,14 +329,14 @@ Partial Public Class CustTeltaDex
     End Sub
 
     Private Sub tb규격_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb품명.GotFocus, tb규격.GotFocus
-        ' The input language follows cfgFHAN_ON2. Only the name box is switched, even when the
-        ' spec box receives focus. Other setting values leave the IME unchanged.
+        ' The input language follows cfgFHAN_ON2 and is set on the box that receives focus.
+        ' Other setting values leave the IME unchanged.
         Select Case cfgFHAN_ON2
             Case 1
-                tb품명.ImeMode = ImeMode.Hangul
+                CType(sender, Control).ImeMode = ImeMode.Hangul
             Case 2
 
-                tb품명.ImeMode = ImeMode.Alpha
+                CType(sender, Control).ImeMode = ImeMode.Alpha
 
         End Select
     End Sub

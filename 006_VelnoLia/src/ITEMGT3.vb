@@ -616,9 +616,9 @@ Public Class ITEMGT3
     Private Sub tb검색문자_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb규격.GotFocus, tb품명.GotFocus
         Select Case cfgFHAN_ON2   '검색창 한영전환
             Case 1
-                tb품명.ImeMode = Windows.Forms.ImeMode.Hangul
+                CType(sender, Control).ImeMode = Windows.Forms.ImeMode.Hangul
             Case 2
-                tb품명.ImeMode = Windows.Forms.ImeMode.Alpha
+                CType(sender, Control).ImeMode = Windows.Forms.ImeMode.Alpha
         End Select
     End Sub
 
