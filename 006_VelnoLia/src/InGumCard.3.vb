@@ -506,8 +506,8 @@ Partial Public Class InGumCard
     End Sub
 
     ''' <summary>
-    ''' Attached only to tb면세금액. Whenever drAT finds "." or "-" in the text, five backspace
-    ''' keystrokes are sent through SendKey.
+    ''' Attached only to tb면세금액. Whenever drAT finds "." or "-" in the text, one backspace
+    ''' keystroke is sent through SendKey, which erases the character just typed.
     ''' </summary>
     Private Sub 숫자만(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb면세금액.TextChanged
 
@@ -515,10 +515,6 @@ Partial Public Class InGumCard
         Dim str = tb.Text
         If drAT(".", str, False) > 0 OrElse drAT("-", str, False) > 0 Then
 
-            Call SendKey("{BACKSPACE}")
-            Call SendKey("{BACKSPACE}")
-            Call SendKey("{BACKSPACE}")
-            Call SendKey("{BACKSPACE}")
             Call SendKey("{BACKSPACE}")
 
         End If
