@@ -283,6 +283,7 @@ Partial Public Class WS_ITEM : Inherits System.Windows.Forms.Form
             Call F초기설정()
             Call 품목그리드자료불러오기(False)
         End If
+        new폼양식변경.Dispose()
     End Sub
     '--------------------
     Private Sub pn대분류_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pn대분류.SizeChanged

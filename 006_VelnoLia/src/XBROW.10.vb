@@ -382,6 +382,7 @@ Partial Public Class XBROW
         ' The local f shadows the field f here. On OK the layout is rebuilt and the data reloaded
         ' with False, unlike the search, which passes True.
         f.MinimizeBox = False : If f.ShowDialog() = Windows.Forms.DialogResult.OK Then ItemForm() : DataLoad(False) : Display()
+        f.Dispose()
     End Sub
 
     Private Sub ctm확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -317,6 +317,7 @@ Partial Public Class XVAT
 
             Call F읽기("")
         End If
+        _frm.Dispose()
 
 
     End Sub

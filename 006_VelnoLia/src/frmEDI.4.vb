@@ -212,6 +212,7 @@ Partial Public Class frmEDI
             pjw()
             pjv()
         End If
+        frm.Dispose()
 
     End Sub
 #End Region

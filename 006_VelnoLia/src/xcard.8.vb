@@ -275,6 +275,7 @@ Partial Public Class XCARD
             Next
             conn = New OleDbConnection(ConnStr) : conn.Open() : atpm(conn, "") : conn.Close()
         End If
+        form.Dispose()
     End Sub
 
     ''' <summary>
