@@ -176,10 +176,15 @@ Partial Public Class ILEST
         ' The fax number comes from the customer record keyed by mCust.
         vxk.c팩스번호 = DBUtil.GuraeRead("", mCust, False, False)
 
+        ' These are running totals: vgsu for quantity, vgdan for amount, vgagm for tax, and vgban
+        ' and vgban3 for conversions 2 and 5. vgno numbers the printed rows.
+        Dim vgno As Integer
+        Dim vgsu, vgdan, vgagm, vgban, vgban3 As Decimal
         ' One connection serves F조회쿼리 and every item lookup in the loop. It is closed only after
         ' the loop ends.
         Dim General As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         General.Open()
+        Try
         Dim vxsql As String = F조회쿼리(General)
 
 #Region " 뷰없는 품목정렬때문에 임시파일 하나만든다 "
@@ -209,10 +214,6 @@ Partial Public Class ILEST
         End If
 #End Region
 
-        ' These are running totals: vgsu for quantity, vgdan for amount, vgagm for tax, and vgban
-        ' and vgban3 for conversions 2 and 5. vgno numbers the printed rows.
-        Dim vgno As Integer
-        Dim vgsu, vgdan, vgagm, vgban, vgban3 As Decimal
         ' The bound comes from Fps전표 while the cells come from fpS2, so the loop relies on the
         ' copy holding the same number of rows.
         For vblno As Integer = 0 To Fps전표.RowCount - 1
@@ -418,7 +419,9 @@ Partial Public Class ILEST
         Next vblno
         ' The database is no longer needed once every row is filled, since the totals come from
         ' the running sums.
-        General.Close()
+        Finally
+            General.Close()
+        End Try
 
         '//합계표시 //20090702
         '//부가세 단위 PICGUM
