@@ -129,6 +129,7 @@ Partial Public Class ILEST
         ' second pass.
         Dim conLocal As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         conLocal.Open()
+        Try
 
         Dim ls세금계산서사용 As String
         ls세금계산서사용 = F세금계산서사용(conLocal)
@@ -794,7 +795,9 @@ Partial Public Class ILEST
         Next
         ' Closed before the preview, which may stay open a long time. No lookups happen after this
         ' point.
-        conLocal.Close()
+        Finally
+            conLocal.Close()
+        End Try
 
         ' Runs only when the last page has room below its last item, and never when no row was
         ' printed, since the counter then stays at 9. The next free row gets the employee text, or
