@@ -90,10 +90,12 @@ Partial Public Class ILEST
                 Exit Sub
             End If
 
+            Dim ct As Integer
             ' The connection stays open through both passes, because item, category and conversion
             ' lookups run per row. It is closed only after the second pass.
             ccc = New System.Data.OleDb.OleDbConnection(config.ConnStr)
             ccc.Open()
+            Try
             ' The text returned here is computed once. It is written into the remark cell of every
             ' sheet.
             vxn = vys(ccc)
@@ -231,7 +233,7 @@ Partial Public Class ILEST
             ' The second pass restarts the row counter from the front header. cJG counts item rows
             ' across all sheets. ct is the index of the current sheet, and -1 means no sheet yet.
             cJ = kJ : cJG = 0
-            Dim ct As Integer = -1
+            ct = -1
             RSUMEX = 0
             Dim TP, ZE, ZG, rSB As Integer
             Dim EA, GUM, rVAL, SUM, cSP As Decimal
@@ -598,7 +600,9 @@ Partial Public Class ILEST
                     If cJ = vxu Then cJ = nB
                 End If
             Next
-            ccc.Close()
+            Finally
+                ccc.Close()
+            End Try
             ' With no item rows there are no sheets. The method warns and stops, after the
             ' connection has already been closed.
             If vxk.fp.Sheets.Count = 0 Then
