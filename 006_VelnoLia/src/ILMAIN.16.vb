@@ -218,8 +218,11 @@ Partial Public Class ILMAIN
             wpp(k, True)
             Dim pCon As New OleDbConnection(ConnStr)
             pCon.Open()
-            wno(pCon, k, k, False)
-            pCon.Close()
+            Try
+                wno(pCon, k, k, False)
+            Finally
+                pCon.Close()
+            End Try
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
