@@ -64,8 +64,11 @@ Partial Public Class ILMAIN
         Next
         Dim cn As New OleDbConnection(config.ConnStr)
         cn.Open()
-        wno(cn, n, -1, False)
-        cn.Close()
+        Try
+            wno(cn, n, -1, False)
+        Finally
+            cn.Close()
+        End Try
         wmh.SCR_SUM전체재계산() : wnl()
         wlk = True
         woi(n)
