@@ -51,11 +51,10 @@ Partial Public Class HABGE
         Dim DkD_TOTAL_NANG_TEMP As Decimal
 
 
-        ' The print form is created and registered in config.al독립폼 before any check below can
-        ' return early. An early return leaves it registered but never shown.
+        ' The print form is created before any check below can return early. It is registered in
+        ' config.al독립폼 only just before it is shown.
         vsn = New frmPRINT
 
-        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Text = Me.Text
         vsn.Title = Me.Text
 
@@ -116,6 +115,7 @@ Partial Public Class HABGE
 
         ConnDb = New OleDb.OleDbConnection(ConnStr)
         ConnDb.Open()
+        Try
         rs = ConnDb.CreateCommand
 
         ' The table name is built from the first two characters of vsd, so each base period reads
@@ -310,7 +310,9 @@ Partial Public Class HABGE
             rd.Close()
         End If
         ' The connection is closed only after every reader on this path has been closed.
-        ConnDb.Close()
+        Finally
+            ConnDb.Close()
+        End Try
         i = 0
 
         ' For example, DjSum(3,1)=1000, DsORG_TOTAL=200 and DjSum(3,2)=300 give DwrTOTAL=900. The
@@ -516,6 +518,7 @@ Partial Public Class HABGE
         If cfg숫자("04", "Vs_출력", "") = 0 Then
             vsn.MdiParent = config.n메인폼
         End If
+        config.al독립폼.Add(New Object() {vsn, ""})
         vsn.Show()
     End Sub
 End Class
