@@ -118,6 +118,7 @@ Public Class ItemMerge
             F양식가져오기()
             Fp외부_양식부착()
         End If
+        CLS양식변환.Dispose()
     End Sub
 
     ''' <summary>
