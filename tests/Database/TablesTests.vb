@@ -151,4 +151,35 @@ Public Class TablesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The price list (ITEMLISTpr) fills its 매출단가 and 매입단가 columns through ItemUT.F최종매출가 and F최종매입가,
+    ''' which look for the item's last price year by year down to the first year of the data. A year in which the item
+    ''' was neither sold nor bought answers max() with an empty row: the search goes on through the earlier years and
+    ''' reports an item never traded as unpriced (0), instead of failing on that empty row.
+    ''' </summary>
+    <Fact>
+    Public Sub 최종매출가와_매입가는_거래가_없는_해를_건너뛴다()
+        Dim years() As Integer = {config.svSTARTYEAR + 1, config.svSTARTYEAR}
+        For Each y In years
+            Run("CREATE TABLE SALEDCO" & util.cYY(y) & " (cust INTEGER, custindex INTEGER, gubun TEXT(20), itemcode INTEGER, DANGA DOUBLE, 일자 TEXT(10))")
+        Next
+        ' The program's own connection class (each project compiles its own copy of the OleDb stand-in).
+        Dim conn As Object = Activator.CreateInstance(GetType(ItemUT).Assembly.GetType("System.Data.OleDb.OleDbConnection"), ProgramStart.Database)
+        Dim none As New RadioButton
+        Try
+            conn.Open()
+            Dim lastDay As String = "", unpriced As Boolean
+            Assert.Equal(0D, ItemUT.F최종매출가(conn, lastDay, 17, 0, unpriced, years(0), none, none, ""))
+            Assert.True(unpriced)
+            Assert.Equal(0D, ItemUT.F최종매입가(conn, lastDay, 17, 0, unpriced, years(0), none, none, ""))
+            Assert.True(unpriced)
+        Finally
+            conn.Close()
+            none.Dispose()
+            For Each y In years
+                Run("DROP TABLE SALEDCO" & util.cYY(y))
+            Next
+        End Try
+    End Sub
+
 End Class
