@@ -49,7 +49,7 @@ Partial Module ItemUT
             ta.Fill(tb)
 
             If tb.Rows.Count > 0 Then
-                If Not IsDBNull(tb.Rows(0).Item("SQTY")) AndAlso tb.Rows(0).Item("SQTY") <> 0 Then
+                If NullToNum(tb.Rows(0).Item("SQTY")) <> 0 Then
                     is미등록및ZERO = False
 
                     F최종이동일 = tb.Rows(0).Item("SQTY")
@@ -106,7 +106,7 @@ RETURN_VALUE:
 
 
             If tb.Rows.Count > 0 Then
-                If Not IsDBNull(tb.Rows(0).Item("MDANGA")) AndAlso tb.Rows(0).Item("MDANGA") <> 0 Then
+                If NullToNum(tb.Rows(0).Item("MDANGA")) <> 0 Then
                     is미등록및ZERO = False
 
                     F최종매출가 = tb.Rows(0).Item("MDANGA")
@@ -165,7 +165,7 @@ RETURN_VALUE:
             ta.Fill(tb)
 
             If tb.Rows.Count > 0 Then
-                If Not IsDBNull(tb.Rows(0).Item("MDANGA")) AndAlso tb.Rows(0).Item("MDANGA") <> 0 Then
+                If NullToNum(tb.Rows(0).Item("MDANGA")) <> 0 Then
                     is미등록및ZERO = False
 
                     F최종매입가 = tb.Rows(0).Item("MDANGA")
@@ -217,7 +217,7 @@ RETURN_VALUE:
             ta.Fill(tb)
 
             If tb.Rows.Count > 0 Then
-                If Not IsDBNull(tb.Rows(0).Item("MDANGA")) AndAlso tb.Rows(0).Item("MDANGA") <> 0 Then
+                If NullToNum(tb.Rows(0).Item("MDANGA")) <> 0 Then
                     is미등록및ZERO = False
 
                     F최종발수주가 = tb.Rows(0).Item("MDANGA")
