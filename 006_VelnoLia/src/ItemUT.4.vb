@@ -105,7 +105,7 @@ Partial Module ItemUT
             Case 8
                 RtnValue = "WHERE 관리번호 LIKE '%" & SEEK_MAIN & "%'" & MyAnswer & " OR 품목명 LIKE '%" & SEEK_MAIN & "%' OR  첫글자규격1 LIKE '" & SEEK_MAIN & "%'"
             Case 9
-                RtnValue = "WHERE 관리번호 LIKE '" & SEEK_MAIN & "'-%" & MyAnswer
+                RtnValue = "WHERE 관리번호 LIKE '" & SEEK_MAIN & "-%'" & MyAnswer
             Case 10 '관리번호검색(1.10건까지읶는것)
                 RtnValue = "WHERE 관리번호 LIKE '%" & SEEK_MAIN & "%'" & MyAnswer & " OR 품목명 LIKE '%" & SEEK_MAIN & "%'"
             Case 11
@@ -151,7 +151,7 @@ Partial Module ItemUT
             Case 12
                 RtnValue = "WHERE 관리번호 LIKE '%" & SEEK_MAIN & "%'" & MyAnswer & " OR 첫글자규격1 = '" & drVAL(SEEK_MAIN, True) & "' OR  첫글자규격2='" & SEEK_MAIN & "'"
             Case 13
-                RtnValue = "WHERE 관리번호 LIKE '" & SEEK_MAIN & "'-%" & MyAnswer & " OR 첫글자규격1 = '" & SEEK_MAIN & "' OR 일련번호 = " & drVAL(SEEK_MAIN, True)
+                RtnValue = "WHERE 관리번호 LIKE '" & SEEK_MAIN & "-%'" & MyAnswer & " OR 첫글자규격1 = '" & SEEK_MAIN & "' OR 일련번호 = " & drVAL(SEEK_MAIN, True)
             Case 14
                 If XDB = DB_SERVER AndAlso cfg숫자(FN_SH_ITEM_GETA_CHK, FN_SH_ITEM_CTL, "") = 0 Then
                     '과일EDI 비교
@@ -193,7 +193,7 @@ Partial Module ItemUT
                     End If
                 End If
             Case Else '-- 중복 임시검색법 [1,1,1] 에서사용
-                RtnValue = "WHERE 관리번호 LIKE '" & SEEK_MAIN & "'%" & MyAnswer
+                RtnValue = "WHERE 관리번호 LIKE '" & SEEK_MAIN & "%'" & MyAnswer
         End Select
 
         MyAnswer = cfgRead(FN_SH_ITEM_SEEK_Q_ADD, "", "").Trim
