@@ -45,7 +45,7 @@ Partial Module ItemUT
             strSql = "SELECT * FROM item " & "WHERE 품명 = ? " & "AND 규격 = ? " & "AND 품목관리코드 = ? " & "AND 제외코드 <> " & p제외코드
         End If
 
-        sMsg = "SELECT 코드,품명,규격,차량, 단위, 바코드"
+        sMsg = "다음품목과 중복됩니다." + vbCrLf + vbCrLf
         cmd = New OleDbDataAdapter(strSql, ParamConn)
         ' OLE DB binds parameters by position, not by name, so values must be added in the order
         ' the ? marks appear: 품명, 규격, then 품목관리코드 only when the longer query was chosen.
@@ -163,7 +163,7 @@ Partial Module ItemUT
             strSql = "SELECT count(*) FROM " & pTable & " " & "WHERE 사원명 = ? " & "AND 제외코드 <> " & p제외코드 & " AND CHAIN_CUST=" & CHAIN_CUST항목추가
         End If
 
-        sMsg = ""
+        sMsg = "다음 사원과 중복됩니다." + vbCrLf + vbCrLf
         ocmd = New OleDbDataAdapter(strSql, ParamConn)
         ocmd.SelectCommand.Parameters.AddWithValue("@사원명", p사원명)
         dt = New DataTable
