@@ -32,14 +32,13 @@ Module ItemUT
 		' for code 5 run one query, and the second reads the cached arrays.
 		If (nItemCode > 0 And (is다시읽기 Or nItemCode <> xItem최근읽은코드)) Then
 			
-			Dim conn As New OleDbConnection(ConnStr)
+			Using conn As New OleDbConnection(ConnStr)
 			conn.Open()
 			Dim cmd As OleDbCommand
 			cmd = conn.CreateCommand()
 			cmd.CommandText = "Select * From item Where ICODE= " & CStr(nItemCode)
 			
-			Dim reader As OleDbDataReader
-			reader = cmd.ExecuteReader
+			Using reader As OleDbDataReader = cmd.ExecuteReader
 			If reader.Read Then
 				' Names and values are kept in parallel arrays of the same length, so index i in
 				' one matches index i in the other.
@@ -65,7 +64,9 @@ Module ItemUT
 				ReDim aItemNowInfo(-1)
 			End If
 			reader.Close()
+			End Using
 			conn.Close()
+			End Using
 			xItem최근읽은코드 = nItemCode
 		End If
 		
