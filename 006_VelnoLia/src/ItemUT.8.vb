@@ -110,8 +110,8 @@ Partial Module ItemUT
     Dim DT As New DataTable
     aDap.Fill(DT)
     If DT.Rows.Count > 0 Then
-      itemsubValue(0) = CType(DT.Rows(0)("적립율"), Decimal)
-      itemsubValue(1) = CType(DT.Rows(0)("할인율"), Decimal)
+      itemsubValue(0) = CType(NullToNum(DT.Rows(0)("적립율")), Decimal)
+      itemsubValue(1) = CType(NullToNum(DT.Rows(0)("할인율")), Decimal)
     End If
 
     Return itemsubValue
