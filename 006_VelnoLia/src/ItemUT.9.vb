@@ -44,10 +44,10 @@ Partial Module ItemUT
             Case 4    '두개
 
                 If EMPTY(SEEK_SUB) Then
-                    SEARCH_STR = " (CINT(A.PARTCODE)='" & SEEK_MAIN & "' And " & gs_제외조건 & _
+                    SEARCH_STR = " (CAST(CAST(A.PARTCODE AS INT) AS VARCHAR(20))='" & SEEK_MAIN & "' And " & gs_제외조건 & _
                                  ") OR (A.PRODINAME like '%" & SEEK_MAIN & "%')"
                 Else
-                    SEARCH_STR = " (CINT(A.PARTCODE)='" & SEEK_MAIN & "' AND " & gs_제외조건 & _
+                    SEARCH_STR = " (CAST(CAST(A.PARTCODE AS INT) AS VARCHAR(20))='" & SEEK_MAIN & "' AND " & gs_제외조건 & _
                                  ") OR (A.PRODINAME like '%" & SEEK_MAIN & "%' AND " & _
                                   " PRODINAME like '%" & SEEK_SUB & "%') AND " & gs_제외조건
 
@@ -59,7 +59,7 @@ Partial Module ItemUT
                              ") OR (A.PRODUCT_NAME like '%" & SEEK_MAIN & "%')"
             Case 7  '앞12
                 SEARCH_STR = " (A.PRODINAME like '%" & SEEK_MAIN & "%' And " & gs_제외조건 & _
-                             ") OR (A.PRODINAME like '" & drLEFT(SEEK_MAIN, 12) & "%')"
+                             ") OR (A.PRODINAME like '" & Replace(drLEFT(Replace(SEEK_MAIN, "''", "'"), 12), "'", "''") & "%')"
             Case 8
                 SEARCH_STR = " (A.PRODINAME like '%" & SEEK_MAIN & "%' And " & gs_제외조건 & ") OR " & _
                              " (A.PRODINAME like '" & SEEK_MAIN & "%' OR A.PRODUCT_NAME like '%" & SEEK_MAIN & "%') "
@@ -89,7 +89,7 @@ Partial Module ItemUT
 
                 End If
             Case 12  'PARTCODE 숫자, 일련코드 숫자
-                SEARCH_STR = " ( CINT(A.PARTCODE) like '%" & SEEK_MAIN & "%' AND " & _
+                SEARCH_STR = " ( CAST(CAST(A.PARTCODE AS INT) AS VARCHAR(20)) like '%" & SEEK_MAIN & "%' AND " & _
                              gs_제외조건 & ") OR A.PRODCODE=" & drVAL(SEEK_MAIN, True)
 
             Case 13  '브랜드명 또는 PRODINAME 
@@ -116,9 +116,9 @@ Partial Module ItemUT
                 End If
             Case 17  '주분류+PRODUCT_NAME로 검색 + 단종 제외 ('20110706)
                 If EMPTY(SEEK_SUB) Then
-                    SEARCH_STR = " CINT(A.PARTCODE)='" & SEEK_MAIN & "' AND " & gs_제외조건
+                    SEARCH_STR = " CAST(CAST(A.PARTCODE AS INT) AS VARCHAR(20))='" & SEEK_MAIN & "' AND " & gs_제외조건
                 Else
-                    SEARCH_STR = " (CINT(A.PARTCODE)='" & SEEK_MAIN & "' AND " & _
+                    SEARCH_STR = " (CAST(CAST(A.PARTCODE AS INT) AS VARCHAR(20))='" & SEEK_MAIN & "' AND " & _
                                   gs_제외조건 & " AND PRODINAME like '%" & SEEK_SUB & "%')"
                 End If
             Case 18
@@ -134,9 +134,9 @@ Partial Module ItemUT
                 End If
             Case 19  '주분류+PRODUCT_NAME로 검색('20110706)
                 If EMPTY(SEEK_SUB) Then
-                    SEARCH_STR = " CINT(A.PARTCODE)='" & SEEK_MAIN & "' AND " & gs_제외조건
+                    SEARCH_STR = " CAST(CAST(A.PARTCODE AS INT) AS VARCHAR(20))='" & SEEK_MAIN & "' AND " & gs_제외조건
                 Else
-                    SEARCH_STR = " ( CINT(A.PARTCODE)='" & SEEK_MAIN & "' AND " & _
+                    SEARCH_STR = " ( CAST(CAST(A.PARTCODE AS INT) AS VARCHAR(20))='" & SEEK_MAIN & "' AND " & _
                                   gs_제외조건 & " And A.PRODUCT_NAME like '%" & SEEK_SUB & "%' )"
                 End If
             Case 20
@@ -175,7 +175,7 @@ Partial Module ItemUT
         Dim s_추가검색조건 As String = oDr.cfgRead("FITEM_F_ADD_V", "", "").Trim
         If s_추가검색조건.Length > 0 Then
             Dim s As String
-            s = "select distinct A.PRODINAME from PRODUCT as A INNER JOIN PARTCODES AS C ON A.PARTCODE=C.PARTCODE WHERE  " & _
+            s = "PRODINAME like '%" & _
                  SUBS(s_추가검색조건, 1, 1) & "%'"
             For i As Integer = 2 To s_추가검색조건.Length
                 s = "(" & s & " OR PRODINAME like '%" & SUBS(s_추가검색조건, i, 1) & "%')"
