@@ -231,9 +231,9 @@ Partial Module ItemUT
     Public Function 본사양식(ByVal 전표구분 As String, ByVal EAorGUM As String, Optional ByVal 날짜기간 As String = "", Optional ByVal 별칭 As String = "") As String
 
         본사양식 = ""
-        ' A non-empty range is turned into a where clause before any alias rule appends more
+        ' A non-empty range is turned into an and condition before any alias rule appends more
         ' conditions to it.
-        If 날짜기간 <> "" Then 날짜기간 = " where " & 날짜기간
+        If 날짜기간 <> "" Then 날짜기간 = " and " & 날짜기간
 
         ' Alias rules run only when an alias is given; otherwise only the b3정기사용 slip type can add
         ' a condition.
@@ -251,9 +251,9 @@ Partial Module ItemUT
                 본사양식 = "and 1 = 2 "
             End If
 
-            ' Appended to the range text even when a where clause is already there.
+            ' Appended to the range text as a further condition.
             If 마지막3문자 = "BU" Or 마지막3문자 = "PV" Then
-                날짜기간 += "where 1=1 "
+                날짜기간 += " and 1=1 "
             End If
 
             ' EA&GUM is written into the text as a literal value, not taken from EAorGUM.
@@ -265,9 +265,9 @@ Partial Module ItemUT
             본사양식 = "and 1 = 2 "
         End If
 
-        본사양식 = "SELECT b.약품코드,b.수가코드,b.타수가구분,b.급여율,b.수가구분,b." & 전표구분 & "수가, " & 날짜기간 &
-                        " and b.약품코드 = " & EAorGUM & "'' " & 본사양식 &
-                        "from 본사수가약가 b " & 별칭
+        본사양식 = "SELECT b.약품코드,b.수가코드,b.타수가구분,b.급여율,b.수가구분,b." & 전표구분 & "수가 " &
+                        "from 본사수가약가 b " & 별칭 & " where b.약품코드 = " & EAorGUM & "'' " &
+                        본사양식 & 날짜기간
     End Function
 
     ''' <summary>
@@ -277,8 +277,8 @@ Partial Module ItemUT
     Public Function 지점양식(ByVal 전표구분 As String, ByVal CUSTorDAECHE As String, ByVal 지점코드 As String, ByVal EAorGUM As String, Optional ByVal 날짜기간 As String = "", Optional ByVal 별칭 As String = "") As String
 
         지점양식 = ""
-        ' Same where prefix as in the head office builder, taken from the optional range text.
-        If 날짜기간 <> "" Then 날짜기간 = " where " & 날짜기간
+        ' Same and prefix as in the head office builder, taken from the optional range text.
+        If 날짜기간 <> "" Then 날짜기간 = " and " & 날짜기간
 
         ' Same two-character alias test as in the head office builder; the same three-character
         ' minimum applies.
@@ -320,18 +320,18 @@ Partial Module ItemUT
 
         기초양식ARRY(0) = "Select b.약품코드, "
         기초양식ARRY(1) = 전표구분
-        기초양식ARRY(2) = ",	b.수가Cd, b.수가타입Cd,  b.구분, b.수가, "
-        기초양식ARRY(3) = 날짜기간
-        기초양식ARRY(4) = " And b.수가구분Cd = "
-        기초양식ARRY(5) = CUSTorDAECHE
-        기초양식ARRY(6) = " And b.수가Cd "
-        기초양식ARRY(7) = 지점코드
-        기초양식ARRY(8) = " And b.약품타입 = "
-        기초양식ARRY(9) = EAorGUM
-        기초양식ARRY(10) = "'' "
-        기초양식ARRY(11) = 지점양식
-        기초양식ARRY(12) = " from 수가약가 b "
-        기초양식ARRY(13) = 별칭
+        기초양식ARRY(2) = ",	b.수가Cd, b.수가타입Cd,  b.구분, b.수가 "
+        기초양식ARRY(3) = " from 수가약가 b "
+        기초양식ARRY(4) = 별칭
+        기초양식ARRY(5) = " where b.수가구분Cd = "
+        기초양식ARRY(6) = CUSTorDAECHE
+        기초양식ARRY(7) = " And b.수가Cd = "
+        기초양식ARRY(8) = 지점코드
+        기초양식ARRY(9) = " And b.약품타입 = "
+        기초양식ARRY(10) = EAorGUM
+        기초양식ARRY(11) = "'' "
+        기초양식ARRY(12) = 지점양식
+        기초양식ARRY(13) = 날짜기간
         지점양식 = String.Concat(기초양식ARRY)
     End Function
 
