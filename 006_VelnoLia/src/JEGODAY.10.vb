@@ -82,10 +82,11 @@ Partial Public Class JEGODAY
             ' CInt of an empty cell value gives 0, while non-numeric text throws.
             linkCode = CInt(abok.fpS.Cells(row, abok.pos("품목연결코드", True)).Value)
             ' When cfgFWORK is 20, abmh is replaced after 작업재공량 was already written from its
-            ' earlier value, so the 작업재공량 cell and 작업재공량UNIT show the old abmh, while 재공단가,
+            ' earlier value, so the 작업재공량 cell is written again here, and 작업재공량UNIT, 재공단가,
             ' wipWeight and wipBox below use the new one.
             If config.cfgFWORK = 20 Then
                 abmh = MainUt.nJI_UP(abmd, abme, "작업재공량01")
+                abok.fpS.Cells(row, abok.pos("작업재공량", True)).Text = util.TRA(abmh, config.xxPICEA, "작업재공량", -1, -1)
             End If
             ' Valuation is computed only with the checkbox on; mode 36 takes field differences,
             ' and every other mode asks SUNIB.SUNIBF with linkCode, using abmd for the previous
