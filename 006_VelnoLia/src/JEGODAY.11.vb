@@ -122,7 +122,7 @@ Partial Public Class JEGODAY
             End If
 
             If config.cfgFWORK = 20 Then
-                l_기간매입금액 = MainUt.nJI_UP(기간매입수량, 기간인수수량, "SMSMGKD!@#")
+                l_기간매입금액 = MainUt.nJI_UP(기간매입수량 + 기간불량입고수량 + 기간기타입고수량, 기간인수수량, "SMSMGKD!@#")
                 l_기말금액 = MainUt.nJI_UP(기간매출수량, 기간인계수량, "GMLEKDQJ")
                 l_기말금액 = MainUt.nJI_UP(l_기말금액, 기간불량출고수량 + 기간기타출고수량, "기456준프프")
             Else
