@@ -206,19 +206,19 @@ Partial Public Class JEGODAY
         m_frmPRINTs_자료제외.spEXTEND(78, 1) = ""
         m_frmPRINTs_자료제외.spEXTEND(79, 0) = "8881^공급가^0^^1^R^"
         m_frmPRINTs_자료제외.spEXTEND(79, 1) = ""
-        ' Rows 80 to 85 use the same key strings as rows 54 to 59 (10131 through 16631), unlike
-        ' the 주방 rows above them, which have their own 4441 to 8881 keys.
-        m_frmPRINTs_자료제외.spEXTEND(80, 0) = "10131^이동입고^0^^1^C^"
+        ' Rows 80 to 85 follow the same 주방 key pattern as the rows above them (1011 through
+        ' 1661), like the 4441 to 8881 keys.
+        m_frmPRINTs_자료제외.spEXTEND(80, 0) = "1011^이동입고^0^^1^C^"
         m_frmPRINTs_자료제외.spEXTEND(80, 1) = ""
-        m_frmPRINTs_자료제외.spEXTEND(81, 0) = "11231^이동출고^0^^1^C^"
+        m_frmPRINTs_자료제외.spEXTEND(81, 0) = "1121^이동출고^0^^1^C^"
         m_frmPRINTs_자료제외.spEXTEND(81, 1) = ""
-        m_frmPRINTs_자료제외.spEXTEND(82, 0) = "12131^입출재고^0^^1^R^"
+        m_frmPRINTs_자료제외.spEXTEND(82, 0) = "1211^입출재고^0^^1^R^"
         m_frmPRINTs_자료제외.spEXTEND(82, 1) = ""
-        m_frmPRINTs_자료제외.spEXTEND(83, 0) = "62231^금액^0^^1^R^"
+        m_frmPRINTs_자료제외.spEXTEND(83, 0) = "6221^금액^0^^1^R^"
         m_frmPRINTs_자료제외.spEXTEND(83, 1) = ""
-        m_frmPRINTs_자료제외.spEXTEND(84, 0) = "15531^도매^0^^1^R^"
+        m_frmPRINTs_자료제외.spEXTEND(84, 0) = "1551^도매^0^^1^R^"
         m_frmPRINTs_자료제외.spEXTEND(84, 1) = ""
-        m_frmPRINTs_자료제외.spEXTEND(85, 0) = "16631^소매^0^^1^R^"
+        m_frmPRINTs_자료제외.spEXTEND(85, 0) = "1661^소매^0^^1^R^"
         m_frmPRINTs_자료제외.spEXTEND(85, 1) = ""
 
         ' GetUpperBound gives the highest index, not the count. col therefore equals 85 + U + 1,
