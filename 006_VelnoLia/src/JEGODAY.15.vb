@@ -25,7 +25,7 @@ Partial Public Class JEGODAY
         Dim nStartdate As String
 
         Dim cn As OleDbConnection
-        Dim myReader As OleDbDataReader
+        Dim myReader As OleDbDataReader = Nothing
 
         Dim fldcfg As String
         Dim i필드 As Integer
@@ -116,6 +116,7 @@ Partial Public Class JEGODAY
             init_Pos()
 
             cn = New OleDbConnection(config.ConnStr)
+            Try
             cn.Open()
 
             If ck재고금액평가.Checked Then
@@ -367,6 +368,10 @@ YOUNGSIL2:
 
             myReader.Close()
             cn.Close()
+            Finally
+                If myReader IsNot Nothing Then myReader.Close()
+                cn.Close()
+            End Try
 
             ' -1 means no row survived the filters, so the report ends with a message.
             If j = -1 Then
