@@ -57,7 +57,7 @@ Partial Public Class JEGODAY
         '2005.01.14 최근매입년도두자리 값이 넘어오면 그해 이후 거래가 없는 품목은 출력대상에서 제외하도록 추가
 
         If Not c최근매입년도두자리 = "" Then
-            SQL = SQL & " AND ITEM.최근매입년도 >="
+            SQL = SQL & " AND ITEM.최근매입년도 >= '" & c최근매입년도두자리 & "'"
         End If
 
         SQL = SQL & " AND(ITEM.단위구분 = 'CLH' OR ITEM.단위구분 = '본' OR ITEM.단위구분 = '병')"
@@ -67,8 +67,6 @@ Partial Public Class JEGODAY
         Else
             SQL = SQL & p지점코드 & " BETWEEN " & p지점코드 & ")"
         End If
-
-        SQL = SQL & " ORDER BY ITEM.품목코드"
 
         s기초년월 = ""
         e품명구분 = ""
@@ -242,6 +240,8 @@ Partial Public Class JEGODAY
         End If
 
         SQL = SQL & " AND(" & e품명 & " BETWEEN " & s품명
+
+        SQL = SQL & " ORDER BY ITEM.품목코드"
 
         Return SQL
 
