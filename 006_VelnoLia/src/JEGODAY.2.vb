@@ -116,7 +116,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         ck자유품목제외.Checked = BooIF(SUBS(abog, 8, 1) = "O", True, False)
         cb품목정렬.SelectedIndex = CInt(drVAL(SUBS(abog, 9, 2), True))
         ck소계.Checked = BooIF(SUBS(abog, 11, 1) = "O", True, False)
-        ck관리코드출력.Checked = BooIF(SUBS(abog, 12, 1) <> "O", True, False)
+        ck관리코드출력.Checked = BooIF(SUBS(abog, 12, 1) = "O", True, False)
         rd입출고OR재고있는품목only.Checked = BooIF(SUBS(abog, 13, 1) = "O", True, False)
         rdonly해제.Checked = BooIF(SUBS(abog, 14, 1) = "O", True, False)
         rd입출고AND재고있는품목only.Checked = BooIF(SUBS(abog, 15, 1) = "O", True, False)
