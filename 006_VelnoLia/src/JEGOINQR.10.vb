@@ -484,6 +484,8 @@ PASS:
         con = New OleDbConnection(config.ConnStr)
         con.Open()
         cmd = con.CreateCommand
+        Dim trans As OleDbTransaction = con.BeginTransaction()
+        cmd.Transaction = trans
 
         ' The mapping table is emptied first, and any failure here aborts before anything is
         ' inserted.
@@ -503,12 +505,12 @@ PASS:
 
 
         UPDATE_전표거래처품목코드INSERT = "INSERT INTO 거래처품목코드2004전표코드  (전표품목코드, 거래처코드, 품목코드)  SELECT " & _
+            " X.품명전부코드, " & _
             " X.거래처코드, " & _
-            " X.품목코드, " & _
             " X.품목코드 " & _
             " FROM " & SQL_전표임시거래처코드 & " X " & _
             " WHERE X.거래처코드>0 " & _
-            " and X.거래처코드 Not In (SELECT S.전표품목코드 FROM strCODEMATCH S) "
+            " and X.품명전부코드 Not In (SELECT S.전표품목코드 FROM strCODEMATCH S) "
 
         ' Selects distinct slip rows with a positive 거래처코드 whose 품명전부코드 has no match in
         ' strCODEMATCH.
@@ -519,13 +521,15 @@ PASS:
         Dim adp목록 As OleDbDataAdapter
         Dim tbl목록 As DataTable
 
-        ' In UPDATE mode, one command text holds both the UPDATE and the INSERT, joined by a
-        ' semicolon.
+        ' In UPDATE mode, the UPDATE and the INSERT run as two separate commands, in that order.
         If config.XDB = "UPDATE" Then
 
-            SQL로그 = UPDATE_전표거래처품목코드UPDATE & " ; " & UPDATE_전표거래처품목코드INSERT
+            SQL로그 = UPDATE_전표거래처품목코드UPDATE
 
             Try
+                cmd.CommandText = SQL로그
+                cmd.ExecuteNonQuery()
+                SQL로그 = UPDATE_전표거래처품목코드INSERT
                 cmd.CommandText = SQL로그
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
@@ -539,6 +543,7 @@ PASS:
 
             ' Otherwise the distinct list is read into memory and inserted one row at a time.
             adp목록 = New OleDbDataAdapter(SQL_전표거래목록, con)
+            adp목록.SelectCommand.Transaction = trans
             tbl목록 = New DataTable
 
             Try
@@ -570,6 +575,7 @@ PASS:
         End If
 
         ' The list is reloaded only after a full run; every error path exits before this point.
+        trans.Commit()
         con.Close()
         Cursor = Cursors.Arrow
         MsgBox("작업을 종료합니다.")
