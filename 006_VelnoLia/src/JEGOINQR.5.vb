@@ -37,6 +37,7 @@ Partial Public Class JEGOINQR
         Dim itemCode As Int32
         Dim idx As Int32
         Dim is오류 As Boolean
+        Dim is거래품목로드 As Boolean = False
 
         Dim Fields As String = dr설정("LORMELIA.dbo.JEGOINQR.FIELD_NAME")
         For idx = 3 To abzm.spFIELD.GetUpperBound(0)
@@ -107,6 +108,7 @@ Partial Public Class JEGOINQR
             End Try
             If Not is오류 Then
                 abzu.DefaultView.Sort = dr설정("SORT필드")
+                is거래품목로드 = True
 
                 xSort필드 = ""
                 If cfg숫자(dr설정("정렬기준"), dr설정("전체"), "") = 1 Then
@@ -177,7 +179,7 @@ Partial Public Class JEGOINQR
             For idx = 0 To dt_pub.Rows.Count - 1
                 xSort필드 = ""
                 itemCode = CType(dt_pub.Rows(idx)(dr설정("ITEM_ADMIN_CODE")), Integer)
-                If abzu.Rows.Count > 0 Then
+                If is거래품목로드 AndAlso abzu.Rows.Count > 0 Then
                     pos = abzu.DefaultView.Find(itemCode)
                     If pos > -1 Then
                         xSort필드 = NullToStr(abzu.DefaultView.Item(pos)(dr설정("본사재고")))
