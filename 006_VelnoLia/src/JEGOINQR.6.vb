@@ -243,21 +243,22 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                                 End If
                             Else
                                 '예약수량 계산 > 이동예약포함 출고가능수량계산
+                                Dim i예약재고 As Decimal = i재고
                                 If 이동예약수량 > 0 Then
                                     ' A positive move reservation adds reserved boxes times
                                     ' the reserved quantity. For example, stock 10, 2 reserved
                                     ' boxes and a reservation of 3 give 10 + 2*3 = 16.
-                                    i재고 += (i지점예약박스재고 * 이동예약수량)
+                                    i예약재고 += (i지점예약박스재고 * 이동예약수량)
                                 Else
                                     ' Otherwise the stock is scaled by the box conversion and
                                     ' the reserved boxes are added. For example, 10 * 12 + 5 =
                                     ' 125.
-                                    i재고 = i재고 * i지점입고박스환산 + i지점예약박스재고
+                                    i예약재고 = i예약재고 * i지점입고박스환산 + i지점예약박스재고
                                 End If
                                 If abzm.spFIELD(i필드, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339402) Then
-                                    변환값 = i재고
+                                    변환값 = i예약재고
                                 Else
-                                    변환값 = MainUt.Ea2Box(이동예약수량 + i지점입고박스환산, i재고, True, 0, 0, False)
+                                    변환값 = MainUt.Ea2Box(이동예약수량 + i지점입고박스환산, i예약재고, True, 0, 0, False)
                                 End If
                             End If
                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339412) : 변환값 = util.NullToNum(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339424))) '예약수량
