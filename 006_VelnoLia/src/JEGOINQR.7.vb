@@ -239,6 +239,7 @@ Partial Public Class JEGOINQR
             acap(False)
             F품목행선택(Me.abyt)
         End If
+        frm.Dispose()
         Me.FpItem.Focus()
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Arrow
     End Sub
@@ -328,6 +329,7 @@ Partial Public Class JEGOINQR
         ' then reused for the item screen when F실행 returns a positive code.
         Dim frmAS_item As Object = New ItemGet("선택없이바로실행", 0, 1, False)
         Me.abyt = frmAS_item.F실행("", "")
+        frmAS_item.Dispose()
         Me.abyu = Me.abyt
         If Me.abyt > 0 Then
             frmAS_item = F품목화면(xx품목조회화면, Me.abyt, is포스)
@@ -340,6 +342,7 @@ Partial Public Class JEGOINQR
                 acap(False)
                 F품목행선택(Me.abyt)
             End If
+            frmAS_item.Dispose()
         End If
         Me.FpItem.Focus()
         Me.Cursor = Windows.Forms.Cursors.Arrow
