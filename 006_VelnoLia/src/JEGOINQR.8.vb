@@ -48,11 +48,12 @@ Partial Public Class JEGOINQR
                 Exit Sub
             End If
 
+            Try
             cn.Open()
             Cm = cn.CreateCommand
             Cm.CommandText = "select itemcode from ITEMNOVIEW where ITEMCODE =" & int_품목코드
             dr = Cm.ExecuteReader
-            If dr.Read AndAlso util.NullToStr(dr("itemcode")) = "" Then
+            If Not dr.Read OrElse util.NullToStr(dr("itemcode")) = "" Then
                 처리여부 = True
             End If
             dr.Close()
@@ -72,6 +73,10 @@ Partial Public Class JEGOINQR
 
             End If
             cn.Close()
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                cn.Close()
+            End Try
 
         Else
 
@@ -109,6 +114,8 @@ Partial Public Class JEGOINQR
 
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
+                cn.Close()
             End Try
 
         End If
