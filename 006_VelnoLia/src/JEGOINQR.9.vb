@@ -366,9 +366,14 @@ Partial Public Class JEGOINQR
 	End Sub
 
 	Private Sub ctm품목연간거래현황_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목연간거래현황.Click
+		If lstItem.RowCount = 0 Then
+			Exit Sub
+		End If
+		Dim row As Integer = lstItem.ActiveRowIndex
+		m_sa코드 = CInt(lstItem.Cells(row, fpu.pos("", True, True)).Value)
 		Me.Cursor = Cursors.WaitCursor
 		Dim frm As New ItemGt4
-		' Uses m_sa코드 as the last handler left it; the active row is not read here.
+		' Uses the code of the active row, read just above.
 		frm.c코드 = m_sa코드
 		frm.ShowDialog()
 		Me.Cursor = Cursors.Arrow
