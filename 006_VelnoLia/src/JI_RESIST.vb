@@ -13,7 +13,7 @@ Public Class JI_RESIST
     Dim eve_ck As Object
     Dim eve As EventArgs
     Dim IsInitOK As Boolean
-    Dim 개별ID As ArrayList
+    Dim 개별ID As New ArrayList
 #Region "폼액션"
     Dim fp3유틸 As fp유틸
     Dim fp4유틸 As fp유틸
@@ -42,6 +42,7 @@ Public Class JI_RESIST
 #End Region
 #Region "SUB INITAIL"
     Private Sub INITAIL(ByVal eve_ck As Object, ByVal eve As EventArgs) Handles MyBase.Activated
+        If Me.IsInitOK Then Exit Sub
         Me.KeyPreview = True
         Call gridSetting() '스프레드 및 기타 설정
         Call setLayout()  '윈도우 크기조절
@@ -64,6 +65,7 @@ Public Class JI_RESIST
             Dim cho As Integer = config.ini.dv.Find("30" & STRZERO(i, 3))
             Dim j As Integer = CInt(drVAL(CStr(config.ini.dv(cho).Item("내용")), True))
             Dim drview As DataView = dt.DefaultView
+            drview.Sort = "코드"
             If (j > 0) Then
                 cho = drview.Find(j)
                 If (cho > -1) Then
@@ -110,8 +112,8 @@ Public Class JI_RESIST
     Private Sub gridSetting()
         '98~99 : 그리드셋팅
         fp3유틸 = New fp유틸(Fp대분류)
-        fp3유틸.spFIELD = New String(,) {{"선택", "", ""}, _
-        {"코드", "", ""}}
+        fp3유틸.spFIELD = New String(,) {{"코드", "", ""}, _
+        {"내용", "", ""}}
         fp3유틸.spEXTEND = New String(-1, -1) {}
         fp3유틸.fp정의(False, True)
         fp.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
@@ -180,10 +182,12 @@ Public Class JI_RESIST
                 sql검색 = sql검색 & 개별ID.Item(i) & ","
             Next
             If 개별ID.Count = 0 Then
-                sql검색 = " '0' "
+                sql검색 = " ('0') "
             Else
                 sql검색 = " (" & drLEFT(sql검색, sql검색.Length - 1) & ") "
             End If
+        ElseIf sql검색 = "" Then
+            sql검색 = " ('0') "
         End If
         Dim myConnection_이전 As New OleDb.OleDbConnection(ConnStr)
         Dim TableName As String = "LK"
@@ -294,7 +298,7 @@ Public Class JI_RESIST
 #End Region
 #Region "BUTTON"
     Private Sub btSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSearch.Click
-        Call F읽기("대체품목조회" & Replace(Me.tb상호.Text.Trim, "'", "''") & "%")
+        Call F읽기(" ('대체품목조회" & Replace(Me.tb상호.Text.Trim, "'", "''") & "%') ")
         Dim cho As Integer = GuraeStrFind(Me.tb상호.Text.TrimEnd)
         If (cho > -1) Then
             Me.Fps대분류.SetActiveCell(cho, 0)
@@ -319,11 +323,11 @@ Public Class JI_RESIST
         Next i
         삽입여부 = True
         If drVAL(Me.fpS.Cells(대체품목, Me.fp4유틸.pos("코드", True, True)).Text, True) > 0 Then
-            삽입여부 = MSGNOYES(Me.fpS.Cells(대체품목, Me.fp4유틸.pos("내용", True, True)).Text & " 위치에 " & Me.Fps대분류.Cells(rowValue, Me.fp4유틸.pos("내용", True, True)).Text & "을(를) 삽입하시겠습니까?", "확인")
+            삽입여부 = MSGNOYES(Me.fpS.Cells(대체품목, Me.fp4유틸.pos("내용", True, True)).Text & " 위치에 " & Me.Fps대분류.Cells(rowValue, Me.fp3유틸.pos("내용", True, True)).Text & "을(를) 삽입하시겠습니까?", "확인")
         End If
         If (삽입여부) Then
             Me.fpS.Cells(대체품목, Me.fp4유틸.pos("코드", True, True)).Text = CStr(코드제거)
-            Me.fpS.Cells(대체품목, Me.fp4유틸.pos("내용", True, True)).Text = Me.Fps대분류.Cells(rowValue, Me.fp4유틸.pos("내용", True, True)).Text
+            Me.fpS.Cells(대체품목, Me.fp4유틸.pos("내용", True, True)).Text = Me.Fps대분류.Cells(rowValue, Me.fp3유틸.pos("내용", True, True)).Text
             If 대체품목 + 1 <= 300 Then
                 Me.fpS.SetActiveCell(대체품목 + 1, 0)
                 Me.fpS.AddSelection(대체품목 + 1, 0, 1, 1)
@@ -355,7 +359,7 @@ Public Class JI_RESIST
     Private Sub bt저장_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장.Click
         config.ini.F공통처리초기화읽기("", True)
         For i As Integer = 1 To 400
-            Dim cho As Integer = config.ini.dv.Find("40" & STRZERO(i, 3))
+            Dim cho As Integer = config.ini.dv.Find("30" & STRZERO(i, 3))
             config.ini.dv(cho)("내용") = drVAL(Me.fpS.Cells(i - 1, Me.fp4유틸.pos("코드", True, True)).Text, True)
         Next i
         config.ini.ap.Update(config.ini.dt)
@@ -381,6 +385,7 @@ Public Class JI_RESIST
             Exit Sub
         End If
         별칭 = InputBox(코드 & "의 별칭을 입력하세요.", 별칭, 별칭)
+        If 별칭 = "" Then Exit Sub
         Dim myCommand As OleDbCommand
         Dim myConnection As OleDbConnection
         myConnection = New OleDbConnection(ConnStr)
