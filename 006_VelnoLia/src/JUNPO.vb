@@ -627,10 +627,10 @@ Public Class JUNPO
             sel = 5
         End If
 
-        ' ii is the index of the next line across all rows. The loop ends only through Exit While
-        ' once ii passes the last line, and an empty list never enters it.
+        ' ii is the index of the next line across all rows. The loop ends once every line has been
+        ' placed, and an empty list never enters it.
         ii = -1
-        While LINECNT > 0
+        While ii + 1 < LINECNT
             FpS.RowCount = FpS.RowCount + 1
             i = FpS.RowCount - 1
 
@@ -808,6 +808,9 @@ Public Class JUNPO
                         If n부가세 <> 0 Then
                             Keep_라인수.Add(New Object() {MainUt.GURSTR_Full(253), n부가세, br2, "", 0, ""})
                         End If
+                        If ck부가세한줄처리.Checked = True AndAlso 총계부가세 <> 0 AndAlso ifm = dt2.Rows.Count - 1 Then
+                            Keep_라인수.Add(New Object() {MainUt.GURSTR_Full(56), 총계부가세, "", "", 0, ""})
+                        End If
                     End If
 
                 ' Kind 10 writes one line per row with the converted code from n수량 and the price
@@ -853,13 +856,13 @@ Public Class JUNPO
                 ' 1000 and 1100.
                 Case 5, 6, 7, 8
                     ' With svFJEJO 1 the item's class adjusts the codes. In kinds 5 and 7, class 1
-                    ' switches gITEM to 175; in kinds 6 and 8, class 2 or 3 gives gPROJECT 42 or
-                    ' 43 and any other class gives 193. These are fields, so the change persists
-                    ' for later rows and calls until something resets it.
+                    ' switches gITEM to 175 and any other class gives 172; in kinds 6 and 8, class
+                    ' 2 or 3 gives gPROJECT 42 or 43 and any other class gives 193. These are
+                    ' fields, so the change persists for later calls until something resets it.
                     If config.svFJEJO = 1 Then
                         품목구분 = ItemUT.ItemRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2364056), n품목, False, False)
                         If Key_그룹 = 5 Or Key_그룹 = 7 Then
-                            If 품목구분 = 1 Then gITEM = 175
+                            If 품목구분 = 1 Then gITEM = 175 Else gITEM = 172
                         ElseIf Key_그룹 = 6 Or Key_그룹 = 8 Then
                             If 품목구분 = 2 Or 품목구분 = 3 Then
                                 gPROJECT = 40 + 품목구분
