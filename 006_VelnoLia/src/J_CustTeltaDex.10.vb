@@ -140,9 +140,9 @@ Partial Public Class J_CustTeltaDex
                     n입금금액 = n입금금액 + nn입금금액
 
                     ' The cell values come from drVAL and TRA rather than the raw fields.
-                    fpS.Cells(j, aaef.pos("출금금액", True, True)).Value = TRA(drVAL(NullToStr(.Item("입금금액")), True), , , 0)
+                    fpS.Cells(j, aaef.pos("출금금액", True, True)).Value = TRA(drVAL(NullToStr(.Item("출금금액")), True), , , 0)
 
-                    fpS.Cells(j, aaef.pos("입금금액", True, True)).Value = TRA(drVAL(NullToStr(.Item("출금금액")), True), , , 0)
+                    fpS.Cells(j, aaef.pos("입금금액", True, True)).Value = TRA(drVAL(NullToStr(.Item("입금금액")), True), , , 0)
 
 
                     fpS.Cells(j, aaef.pos("메모", True, True)).Value = TRA(drVAL(NullToStr(.Item("메모")), True), , , 0)
@@ -165,7 +165,6 @@ Partial Public Class J_CustTeltaDex
                     ' deposit. An entry is unposted when 변경순번 <= 0 and 처리순번 = 0 (marked ◈), marked
                     ' △ when 처리순번 = 1, and otherwise shows its 변경순번.
                     If (nn출금금액 > 0) Then
-                        n출금금액 = n출금금액 + nn출금금액
 
                         If NullToNum(.Item("변경순번")) <= 0 And (NullToNum(.Item("처리순번")) = 0) Then
                             ' n1/nOutAua count only unposted rows whose 입금출금여부 string falls
@@ -194,7 +193,6 @@ Partial Public Class J_CustTeltaDex
                         End If
 
                     ElseIf (nn입금금액 > 0) Then
-                        nInAua_Atot = nInAua_Atot + nn입금금액
 
                         If NullToNum(.Item("변경순번")) <= 0 And (NullToNum(.Item("처리순번")) = 0) Then
                             If str1 <= strIO And Str2 >= strIO Then
@@ -254,7 +252,7 @@ Partial Public Class J_CustTeltaDex
 
         ' The summary is built from the accumulators after the loop, so an empty result shows zero
         ' totals.
-        lb합계.Text = "입금: " & TRA(n출금금액, , , -1, -1).Trim & "  " & "출금: " & TRA(n입금금액, , , -1, -1).Trim & " " & "총잔액: " & TRA(n7, , , -1, -1).Trim
+        lb합계.Text = "입금: " & TRA(n입금금액, , , -1, -1).Trim & "  " & "출금: " & TRA(n출금금액, , , -1, -1).Trim & " " & "총잔액: " & TRA(n7, , , -1, -1).Trim
         ' Each pair reads as in-range / all-loaded, for both amount and count.
         lb가수금_가지급금.Text = "미결출금: " & TRA(nOutAua, , , -1, -1).Trim & "/ " & TRA(nOutAua_Atot, , , -1, -1).Trim & " 출금건수: " & n1 & "/ " & n2 _
                               & "  미결입금: " & TRA(nInAua, , , -1, -1).Trim & "/ " & TRA(nInAua_Atot, , , -1, -1).Trim & " 입금건수: " & n3 & "/ " & n4 & " "
