@@ -170,9 +170,8 @@ Partial Public Class J_CustTeltaDex
 
         Dim intA As String = "J_중복데이터제거.exe"
 
-        ' A bare file name is resolved against the process's current directory, not against
-        ' str_전산Path.
-        If Not (File.Exists(intA)) Then
+        ' The tool is looked up under str_전산Path, where the update step below also looks for it.
+        If Not (File.Exists(path_통장등록)) Then
             MsgBox("확인필요!J_중복데이터제거.exe 파일을 못찾습니다.", MsgBoxStyle.Critical, "확인필요")
 
             Exit Sub
@@ -471,10 +470,10 @@ Partial Public Class J_CustTeltaDex
             '검사
 
             For i = 0 To fpS.RowCount - 1
-                ' A checked row whose cn적요2 text is anything other than 매출 or 매입 stops the whole
-                ' action before any database write.
+                ' A checked row whose cn적요2 text is anything other than 매출, 매입 or 가수금 stops the
+                ' whole action before any database write.
                 If fpS.Cells(i, fgSheet.pos(cn선택구분, True, True)).Value = True And
-                (fpS.Cells(i, fgSheet.pos(cn적요2, True, True)).Text <> "매출" And fpS.Cells(i, fgSheet.pos(cn적요2, True, True)).Text <> "매입") Then
+                (fpS.Cells(i, fgSheet.pos(cn적요2, True, True)).Text <> "매출" And fpS.Cells(i, fgSheet.pos(cn적요2, True, True)).Text <> "매입" And fpS.Cells(i, fgSheet.pos(cn적요2, True, True)).Text <> "가수금") Then
                     MsgBox("선택된 행 중에 빈칸 혹은 매출/매입을 제외하고 설정하실 수 없습니다." & ControlChars.CrLf & "한번에 하나의 옵션을 선택해주세요!")
                     Exit Sub
                 Else
@@ -525,9 +524,9 @@ Partial Public Class J_CustTeltaDex
                                 For j = 0 To fpS.ColumnCount - 1
                                     fpS.Cells(i, j).ForeColor = Color.Black
                                 Next
-                                ' CDbl on the cell text throws if the amount cell is empty or not
-                                ' numeric.
-                                If CDbl(fpS.Cells(i, fgSheet.pos(cn금액1, True, True)).Text) > 0 Then
+                                ' An empty amount cell counts as not positive; CDbl on the cell text
+                                ' throws if it is not numeric.
+                                If fpS.Cells(i, fgSheet.pos(cn금액1, True, True)).Text.Trim <> "" AndAlso CDbl(fpS.Cells(i, fgSheet.pos(cn금액1, True, True)).Text) > 0 Then
                                     fpS.Cells(i, fgSheet.pos(cn금액1, True, True)).ForeColor = Color.OrangeRed
                                     fpS.Cells(i, fgSheet.pos(cn지출1, True, True)).ForeColor = Color.OrangeRed
                                     fpS.Cells(i, fgSheet.pos(cn적요1, True, True)).ForeColor = Color.OrangeRed
