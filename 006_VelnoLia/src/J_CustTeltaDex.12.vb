@@ -58,6 +58,7 @@ Partial Public Class J_CustTeltaDex
             Try
                 da.Fill(RtnDS)
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             fp가수금S.RowCount = 0 : fp가수금S.RowCount = RtnDS.DefaultView.Count
@@ -161,6 +162,7 @@ Partial Public Class J_CustTeltaDex
             Next
             If 실행여부 = False Then MsgBox(drno("2223054")) : Exit Sub
             연결객체 = New System.Data.OleDb.OleDbConnection(config.ConnStr)
+            Try
             연결객체.Open() : aaco = 연결객체.CreateCommand()   '명령객체 생성
 
             Dim 전표번호 As Integer = 1 : aafq -= 1
@@ -178,7 +180,11 @@ Partial Public Class J_CustTeltaDex
                     aajh(i, 그룹번호, 연결객체, aaco)
                 End If
             Next
-            연결객체.Close()
+            Finally
+                If aaco IsNot Nothing Then aaco.Dispose()
+                연결객체.Close()
+                연결객체.Dispose()
+            End Try
             For i = 0 To fpS.RowCount - 1
                 fpS.Cells(i, aaef.pos("", True, True)).Value = False
             Next
