@@ -249,6 +249,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
         If mk_aldavel Then
             frm = New TIOSHEET(gbNo, nCnt)
             frm.ShowDialog()
+            frm.Dispose()
             mk_aldavel = False
         End If
     End Sub
@@ -311,7 +312,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
                     Exit Sub
                 End If
                 If util.drVAL(fpS.Cells(k, m_FPUtil.pos("전송")).Text) > 0 Then
-                    MsgBox("이미 전송된 자료입니다. 번호 : " + CStr(newNo))
+                    MsgBox("이미 전송된 자료입니다. 번호 : " + fpS.Cells(k, m_FPUtil.pos("전송")).Text)
                     Exit Sub
                 End If
                 If util.drVAL(lb거래처코드.Text) = 0 Then
