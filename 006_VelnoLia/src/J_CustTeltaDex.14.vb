@@ -263,6 +263,7 @@ Partial Public Class J_CustTeltaDex
 
             fr_TIOSHEET = New TIOSHEET(spc, new_num)
             fr_TIOSHEET.ShowDialog()
+            fr_TIOSHEET.Dispose()
             mSocket = False
 
         End If
@@ -355,6 +356,7 @@ Partial Public Class J_CustTeltaDex
 
         mdb = New OleDb.OleDbConnection(config.ConnStr)
         mdb.Open()
+        Try
 
         moledb = mdb.CreateCommand
 
@@ -385,7 +387,9 @@ Partial Public Class J_CustTeltaDex
             End If
         Next i
 
-        mdb.Close()
+        Finally
+            mdb.Close()
+        End Try
 
         ' Clears every tick after saving, then 자료조회 reloads the grid.
         For i = 0 To fpS.RowCount - 1 Step 1
