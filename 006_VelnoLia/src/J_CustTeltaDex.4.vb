@@ -84,7 +84,7 @@ Partial Public Class J_CustTeltaDex
     ''' </summary>
     Private Sub fp색상(ByVal a As Boolean)
         pb시디.Visible = a
-        If a = True Then Me.Cursor = Cursors.Arrow Else Me.Cursor = Cursors.Default
+        If a = True Then Me.Cursor = Cursors.WaitCursor Else Me.Cursor = Cursors.Default
     End Sub
     Private Sub bt계좌거래내역_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt계좌거래내역.Click
         ' The handler runs only when EnAdCode(12068) is True. It then checks the configured
