@@ -43,13 +43,13 @@ Partial Public Class J_CustTeltaDex
 
         ez = " SELECT " &
               " 거래.일자, 거래.순번, 거래.금액, " &
-              sql &
               " 거래.적요, 거래.가수금, 거래.거래처 " &
               zd_테이블명 &
               " FROM " &
               은행명 &
               " 거래  " &
               " where 거래.적요='' and 거래.입출='입금' and 거래.금액<>0 " &
+              sql & " " &
               " order by 거래.일자 , 거래.순번 asc"
         dpt = New OleDbDataAdapter(ez, conn)
         dt = New DataTable
@@ -57,6 +57,8 @@ Partial Public Class J_CustTeltaDex
         Try
             dpt.Fill(dt)
         Catch ex As Exception
+            lb안내.Text = "오류내용: " + ex.Message
+            lb안내.ForeColor = Color.Red
             Exit Sub
         End Try
 
@@ -77,7 +79,7 @@ Partial Public Class J_CustTeltaDex
             fp가수금S.Cells(i, z_fpUtil.pos("거래처", True, True)).Value = NullToStr(cs.Item("거래처"))
             금액 = NullToNum(cs.Item("금액"))
             fp가수금S.Cells(i, z_fpUtil.pos("입금", True, True)).Value = TRA(drVAL(NullToStr(cs.Item("금액")), True), "#,##0", "0", 0, -1)
-            fp가수금S.Cells(i, z_fpUtil.pos("출금", True, True)).Value = TRA(drVAL(NullToStr(cs.Item("금액")), True), "#,##0", "0", 0, -1)
+            fp가수금S.Cells(i, z_fpUtil.pos("출금", True, True)).Value = TRA(0, "#,##0", "0", 0, -1)
             fp가수금S.Cells(i, z_fpUtil.pos("잔액", True, True)).Value = TRA(drVAL(NullToStr(cs.Item("잔액")), True), "#,##0", "0", 0, -1)
 
             fp가수금S.Cells(i, z_fpUtil.pos("대여가수금", True, True)).Text = NullToStr(cs.Item("가수금"))
@@ -174,14 +176,14 @@ Partial Public Class J_CustTeltaDex
 
         If dc1 > 0 Then
             Try
-                Dim conn As System.Data.OleDb.OleDbConnection
-                conn = New System.Data.OleDb.OleDbConnection(config.ConnStr)
+                Using conn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
                 conn.Open()
                 za_display(0) = (GuraeReadFast(conn, "일자", dc1, True, False)).ToString
                 za_display(1) = (GuraeReadFast(conn, "거래처", dc1, False, False)).ToString
                 za_display(2) = (GuraeReadFast(conn, "구분", dc1, False, False)).ToString
                 za_display(3) = (GuraeReadFast(conn, "거래처코드", dc1, False, False)).ToString
                 conn.Close()
+                End Using
 
                 tb거래처.Text = za_display(1)
                 lb거래처코드.Text = ASPACE(za_display(3), 12) + "       " + za_display(1)
@@ -276,15 +278,20 @@ Partial Public Class J_CustTeltaDex
 
             If fpS.Cells(i, z_fpUtil.pos("수식", True, True)).Text = "Edit" Then
                 일자 = fpS.Cells(i, z_fpUtil.pos("일자", True, True)).Text
-                sql1 = "SELECT * FROM 거래 WHERE 일자 = ?"
+                sql1 = "SELECT * FROM 거래 WHERE 일자 = ? AND 순번 = ?"
                 ad = New OleDbDataAdapter(sql1, conn)
                 ad.SelectCommand.Parameters.AddWithValue("?", 일자)
+                ad.SelectCommand.Parameters.AddWithValue("?", drVAL(fpS.Cells(i, z_fpUtil.pos("순번", True, True)).Text, True))
                 cb = New OleDbCommandBuilder(ad)
                 dt = New DataTable
                 ad.Fill(dt)
                 If 일자.Trim <> "" AndAlso dt.Rows.Count > 0 Then
                     With dt.Rows(0)
-                        .Item("금액") = fpS.Cells(i, z_fpUtil.pos("입금", True, True)).Text
+                        If drVAL(fpS.Cells(i, z_fpUtil.pos("출금", True, True)).Text, True) > 0 Then
+                            .Item("금액") = fpS.Cells(i, z_fpUtil.pos("출금", True, True)).Text
+                        Else
+                            .Item("금액") = fpS.Cells(i, z_fpUtil.pos("입금", True, True)).Text
+                        End If
                     End With
                     ad.Update(dt)
                     zb_EditMode = False
@@ -351,7 +358,7 @@ Partial Public Class J_CustTeltaDex
             FileSaveSetDialog()
 
         Catch ex As Exception
-            MsgBox("자료가 없습니다!")
+            MsgBox("오류내용: " + ex.Message)
         End Try
         fpCopyS.Columns(z_fpUtil.pos("입금건수", True, True)).Visible = True
         fpCopyS.Columns(z_fpUtil.pos("출가건수", True, True)).Visible = True
