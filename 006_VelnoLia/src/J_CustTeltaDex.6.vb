@@ -88,10 +88,10 @@ Partial Public Class J_CustTeltaDex
             xDa.Update(xDt)
             fpS.Cells(mRow, mEDT.pos("거래처접수", True, True)).Text = 0
             fpS.Cells(mRow, mEDT.pos("거래처수정", True, True)).Text = 0
+            lb안내.Text = "거래처를 다시 접수하였음." + fpS.Cells(mRow, mEDT.pos("거래처명", True, True)).Text
         Catch ex As Exception
             lb안내.Text = "거래처 이력 추가 에러 : " + ex.Message
         End Try
-        lb안내.Text = "거래처를 다시 접수하였음." + fpS.Cells(mRow, mEDT.pos("거래처명", True, True)).Text
     End Sub
     Private Sub bt거래처이력_Click(sender As System.Object, e As System.EventArgs)
         If drVAL(직접입력참고값(0), True) = 0 Then
@@ -289,9 +289,10 @@ Partial Public Class J_CustTeltaDex
                     ' the user may confirm creating a new one (0 is stored); if the row has none,
                     ' the whole link is cancelled.
                     If (xJun.mJunNo = -1 Or xJun.mJunNo = 0) And fpS.Cells(i, mEDT.pos("전표번호", True, True)).Text <> "" Then
-                        If MsgBox("전표를 신규로 만들겠습니까?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+                        If MsgBox("전표를 신규로 만들겠습니까?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then xConn.Close() : Exit Sub
                         xJun.mJunNo = 0
                     ElseIf (xJun.mJunNo = -1 Or xJun.mJunNo = 0) And fpS.Cells(i, mEDT.pos("전표번호", True, True)).Text = "" Then
+                        xConn.Close()
                         Exit Sub
                     End If
                 End If
@@ -299,9 +300,11 @@ Partial Public Class J_CustTeltaDex
                 ' skips this check.
                 If xJun.외부용날짜 <> xDate And xJun.mJunNo <> 0 Then
                     MsgBox("전표날짜가 같지 않습니다.")
+                    xConn.Close()
                     Return
                 End If
                 ' Loads the 바코드 row matching xProduct and stores the voucher number there.
+                xProduct = fpS.Cells(i, mEDT.pos("품목번호", True, True)).Text
                 xString = "SELECT * FROM 바코드 WHERE 품목번호 = ?"
 
                 xDa = New OleDbDataAdapter(xString, xConn)
@@ -333,7 +336,7 @@ Partial Public Class J_CustTeltaDex
                     Else
                         fpS.Cells(i, mEDT.pos("전표번호", True, True)).Text = xJun.mJunNo
                     End If
-                    전표번호처리 = xDr("Pin번호")
+                    전표번호처리 = If(IsDBNull(xDr("Pin번호")), "", CStr(xDr("Pin번호")))
                     '화면 배경색 전표 번호별로 처리
                     fpS배경색입히기(fpS, i, 전표번호처리)
 
@@ -342,8 +345,8 @@ Partial Public Class J_CustTeltaDex
             End If
         Next
         전표번호처리별칼라처리(xConn)
-        ' Connection is closed only on this path; the Exit Sub and Return exits inside the loop
-        ' leave it open.
+        ' Connection is closed on this path; the Exit Sub and Return exits inside the loop close
+        ' it before leaving.
         xConn.Close()
         ' Unchecks every row so the next link starts from an empty selection.
         For i = 0 To fpS.RowCount - 1
