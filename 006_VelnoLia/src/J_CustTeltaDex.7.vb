@@ -71,9 +71,9 @@ Partial Public Class J_CustTeltaDex
             sheet.Cells(row, aaef.pos("enm", True, True)).ForeColor = Color.OrangeRed
         ElseIf sheet.Cells(row, aaef.pos("mny", True, True)).Text = "입금" Then
 
-            sheet.Cells(row, aaef.pos("mny", True, True)).ForeColor = Color.OrangeRed
-            sheet.Cells(row, aaef.pos("dsc", True, True)).ForeColor = Color.OrangeRed
-            sheet.Cells(row, aaef.pos("enm", True, True)).ForeColor = Color.OrangeRed
+            sheet.Cells(row, aaef.pos("mny", True, True)).ForeColor = Color.Blue
+            sheet.Cells(row, aaef.pos("dsc", True, True)).ForeColor = Color.Blue
+            sheet.Cells(row, aaef.pos("enm", True, True)).ForeColor = Color.Blue
         ElseIf sheet.Cells(row, aaef.pos("mjo", True, True)).Text = "매칭" Then
             sheet.Cells(row, aaef.pos("rem", True, True)).ForeColor = Color.Blue
             sheet.Cells(row, aaef.pos("sta", True, True)).ForeColor = Color.Blue
