@@ -123,10 +123,9 @@ Partial Public Class J_CustTeltaDex
 
         Try
             Dim euckr As Encoding = System.Text.Encoding.GetEncoding("euc-kr")
-            Dim file1 As System.IO.StreamWriter
-            file1 = New System.IO.StreamWriter(FilePaths, False, euckr)
-            file1.Write(str)
-            file1.Close()
+            Using file1 As New System.IO.StreamWriter(FilePaths, False, euckr)
+                file1.Write(str)
+            End Using
             JProgressBar.Value = 20
         Catch ex As FileNotFoundException
             isErrorExist = True
