@@ -240,6 +240,8 @@ Partial Public Class J_CustTeltaDex
                 J_config.isErrorExist = True
                 Exit Sub
 
+            Finally
+                If connect IsNot Nothing Then connect.Close()
             End Try
 
 
