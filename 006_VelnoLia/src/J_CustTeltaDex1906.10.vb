@@ -133,6 +133,7 @@ Partial Public Class J_CustTeltaDex1906
         ' Blocks the form until the registration tool closes, so Get은행리스트 reloads the list only
         ' after the tool has written its changes.
         KCBSLauncher.WaitForExit()
+        KCBSLauncher.Dispose()
 
         Get은행리스트()
 
