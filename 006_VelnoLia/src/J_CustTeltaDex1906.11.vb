@@ -162,8 +162,8 @@ Partial Public Class J_CustTeltaDex1906
 
         Dim 일괄변경Flag As Boolean, i2 As Integer, j2 As Integer
         ' Grouping pass. A 매출 row with a nonzero balance joins an earlier group when 입금번호, 품명
-        ' and sign class (ATC) all match. 거래처 is stored for each group but is not part of this
-        ' key. Every other row opens its own group. For example, three 매출 rows with 입금번호 A1,
+        ' and sign class (ATC) all match, and 거래처 matches as well. Every other row opens its
+        ' own group. For example, three 매출 rows with 입금번호 A1,
         ' 품명 X and amount 100 give one group with Num한전표 = 3.
         If chk한전표.Checked Then
             For j2 = 0 To fpS.RowCount - 1
@@ -176,7 +176,7 @@ Partial Public Class J_CustTeltaDex1906
                         If drVAL(fpS.Cells(j2, col잔액).Text, True) <> 0 And fpS.Cells(j2, fpUtil.pos("구분", True, True)).Text = "매출" Then
                             For i2 = 0 To K한전표s.Count - 1
                                 k11 = fpS.Cells(j2, col입금번호).Text
-                                If K한전표s(i2) = fpS.Cells(j2, col입금번호).Text And 품명한전표s(i2) = fpS.Cells(j2, fpUtil.pos("품명", True, True)).Text And 구분한전표s(i2) = ATC Then
+                                If K한전표s(i2) = fpS.Cells(j2, col입금번호).Text And dr한전표(i2) = fpS.Cells(j2, fpUtil.pos("거래처", True, True)).Text And 품명한전표s(i2) = fpS.Cells(j2, fpUtil.pos("품명", True, True)).Text And 구분한전표s(i2) = ATC Then
                                     Num한전표(i2) = Num한전표(i2) + 1 : 일괄변경Flag = False : Exit For
                                 End If
                             Next
@@ -204,6 +204,7 @@ Partial Public Class J_CustTeltaDex1906
         mycon = New OleDb.OleDbConnection(config.ConnStr)
 
         mycon.Open()
+        Try
         ' int거래건수 is reduced by one after counting.
         g_cmd = mycon.CreateCommand : intBD0 = 1 : int거래건수 = int거래건수 - 1
 
@@ -215,8 +216,8 @@ Partial Public Class J_CustTeltaDex1906
                 pKW_NO = K한전표s.Item(i) : 거래처 = dr한전표.Item(i) : 품명 = 품명한전표s.Item(i) : 구분 = 구분한전표s.Item(i) : 행No = No한전표s.Item(i)
                 j거래순번 = 0 : i최종거래순번 = False
                 For j = 0 To fpS.RowCount - 1
-                    ' Only selected rows whose 거래금액 value reads as 0 are considered here.
-                    If fpS.Cells(j, fpUtil.pos("", True, True)).Value = True And drVAL(CStr(fpS.Cells(j, fpUtil.pos("거래금액", True, True)).Value), True) = 0 Then
+                    ' Only selected rows are considered here.
+                    If fpS.Cells(j, fpUtil.pos("", True, True)).Value = True Then
                         If drVAL(fpS.Cells(j, col잔액).Text, True) > 0 Then : Call AC입금(CInt(fpS.Cells(j, col잔액).Text), fpS.Cells(j, fpUtil.pos("거래처", True, True)).Text) : End If
                         sj = CInt(drVAL(CStr(fpS.Cells(j, fpUtil.pos("거래금액", True, True)).Value), True))
                         If drVAL(fpS.Cells(j, fpUtil.pos("거래금액", True, True)).Text, True) > 0 Then : BTC = "0"
@@ -285,7 +286,9 @@ Partial Public Class J_CustTeltaDex1906
                 End If
             Next
         End If
-        mycon.Close()
+        Finally
+            mycon.Close()
+        End Try
 
         ' Clears the header checkbox and every row checkbox, so a second click does not post
         ' the same rows again.
