@@ -31,7 +31,8 @@ Partial Public Class J_CustTeltaDex1906
         Dim r구분값, r영세율 As String
         Dim r거래처계정 As Integer
         Dim r거래처값, r영업담당자, r입고계정, r거래처코드, r전표금액 As String
-        Dim r대체금액, r입고SEQ, r금액 As Integer
+        Dim r대체금액, r입고SEQ As Integer
+        Dim r금액 As Decimal
         Dim r거래일자 As String
         Dim r수불SEQ As Integer
         Dim r거래형태2 As String
@@ -44,7 +45,7 @@ Partial Public Class J_CustTeltaDex1906
 
         r상품코드 = fpS.Cells(CInt(r행), 열관리.pos("상품코드", True, True)).Text
         r거래일자 = fpS.Cells(CInt(r행), 열관리.pos("보고일자", True, True)).Text
-        ' Every numeric cell goes through util.drVAL and then CInt, which rounds to the nearest
+        ' Most numeric cells go through util.drVAL and then CInt, which rounds to the nearest
         ' even integer and throws OverflowException outside the Integer range.
         r금액 = CInt(util.drVAL(fpS.Cells(CInt(r행), 열관리.pos("출고금액", True, True)).Text, True))
         r전표순번 = CInt(util.drVAL(fpS.Cells(CInt(r행), 열관리.pos("전표순번", True, True)).Text, True))
@@ -52,7 +53,7 @@ Partial Public Class J_CustTeltaDex1906
         ' choice as "2" for foreign and "1" for won, and most account and customer choices below
         ' branch on it.
         If util.drVAL(fpS.Cells(CInt(r행), 열관리.pos("외화금액", True, True)).Text, True) > 0 Then
-            r금액 = CInt(util.drVAL(fpS.Cells(CInt(r행), 열관리.pos("외화금액", True, True)).Text, True))
+            r금액 = CDec(util.drVAL(fpS.Cells(CInt(r행), 열관리.pos("외화금액", True, True)).Text, True))
             r구분 = "2"
         Else
             r금액 = CInt(util.drVAL(fpS.Cells(CInt(r행), 열관리.pos("원화금액", True, True)).Text, True))
@@ -183,7 +184,7 @@ Partial Public Class J_CustTeltaDex1906
 
             If config.cfgFJUNINP17 = 2 Then
                 Dim tio As New TIOSHEET()
-                If r거래형태2 = "611-02" And r구분 = "2" Or r거래형태2 = "611-22" Then
+                If r거래형태2 = "611-22" And r구분 = "2" Or r거래형태2 = "611-12" Then
                     tio.mCust = 기준거래처
                 Else
                     tio.mCust = r거래처
@@ -217,7 +218,7 @@ Partial Public Class J_CustTeltaDex1906
             r공급가액 = r원화단가
 
             If r세율 <> 0 Then
-                세액 = CDec(CDbl(r공급가액) * 0.1)
+                세액 = r공급가액 * r세율
             End If
 
 
@@ -574,7 +575,7 @@ Partial Public Class J_CustTeltaDex1906
 
                 ' 마스타색인 is built by joining the fields with "-", so a hyphen inside any field,
                 ' such as the item name, shifts the segments for anyone splitting this value.
-                .Item("마스타색인") = r전표번호 & "-" & util.DTOC(config.x가상시계, False, 0) & "-" & Format(config.x가상시계, "YYYY") & "-" & r구분값 & "-" & r품목명 & "-" & r금액 & "-" & r전표금액 & "-" & r거래처코드 & "-" & r영업담당자 & "-" & r거래처값 & "-" & r품목값 & "-" & r대체금액 & "-" & r거래형태2
+                .Item("마스타색인") = r전표번호 & "-" & util.DTOC(config.x가상시계, False, 0) & "-" & Format(config.x가상시계, "yyyy") & "-" & r구분값 & "-" & r품목명 & "-" & r금액 & "-" & r전표금액 & "-" & r거래처코드 & "-" & r영업담당자 & "-" & r거래처값 & "-" & r품목값 & "-" & r대체금액 & "-" & r거래형태2
                 da.Update(dt)
 
                 ' The row is marked as posted by writing the book number into its 수불장부번호 cell and
@@ -609,6 +610,7 @@ Partial Public Class J_CustTeltaDex1906
                         If 현재처리수 = 1 Then
                             전표창 = New TIOSHEET(r전표번호, r장부번호)
                             전표창.ShowDialog()
+                            전표창.Dispose()
                             전표출력 = False
                         Else
                             MsgBox(총처리수.ToString & " 개 처리 ")
@@ -620,6 +622,7 @@ Partial Public Class J_CustTeltaDex1906
                     If 현재처리수 = 1 Then
                         전표창 = New TIOSHEET(r전표번호, r장부번호)
                         전표창.ShowDialog()
+                        전표창.Dispose()
                         전표출력 = False
                     Else
                         MsgBox(총처리수.ToString & " 개 처리 ")
