@@ -51,21 +51,24 @@ Partial Public Class J_CustTeltaDex1906
                             ' from rG1. The saved value is restored on both the cancel path and
                             ' the OK path, so the forced value does not carry into later calls.
                             fgu = config.cfgFGURCODE
-                            If rArr = rG1 Then
-                                a3 = rG1
-                                config.cfgFGURCODE = 1
-                            Else
-                                a3 = rG2
-                            End If
-                            '입력모드 진입
-                            dans = ""
-                            ' The fourth dialog argument is set only when a column named by
-                            ' StringPool holds one particular value in this row; otherwise it
-                            ' stays empty.
-                            If fpS.Cells(dixx, aapd.pos(StringPool.Get(2260564), True, True)).Text = StringPool.Get(2260576) Then dans = StringPool.Get(2260588) Else dans = ""
-                            FGU2 = New XBROW("입력모드", False, fpS.Cells(dixx, a3).Text, dans)
-                            If FGU2.ShowDialog() <> Windows.Forms.DialogResult.OK Then config.cfgFGURCODE = fgu : Exit Sub
-                            config.cfgFGURCODE = fgu
+                            Try
+                                If rArr = rG1 Then
+                                    a3 = rG1
+                                    config.cfgFGURCODE = 1
+                                Else
+                                    a3 = rG2
+                                End If
+                                '입력모드 진입
+                                dans = ""
+                                ' The fourth dialog argument is set only when a column named by
+                                ' StringPool holds one particular value in this row; otherwise it
+                                ' stays empty.
+                                If fpS.Cells(dixx, aapd.pos(StringPool.Get(2260564), True, True)).Text = StringPool.Get(2260576) Then dans = StringPool.Get(2260588) Else dans = ""
+                                FGU2 = New XBROW("입력모드", False, fpS.Cells(dixx, a3).Text, dans)
+                                If FGU2.ShowDialog() <> Windows.Forms.DialogResult.OK Then config.cfgFGURCODE = fgu : Exit Sub
+                            Finally
+                                config.cfgFGURCODE = fgu
+                            End Try
 
                             ' Only the first row of retArr is read. A first value that drVAL turns
                             ' into zero or less ends the handler before any cell is written.
@@ -148,6 +151,8 @@ Partial Public Class J_CustTeltaDex1906
                                 ' shown in red in lb안내. The row keeps whatever was already
                                 ' written.
                                 lb안내.Text = StringPool.Get(2261006) & ex.Message : lb안내.ForeColor = Color.Red
+                            Finally
+                                If CN IsNot Nothing Then CN.Dispose()
                             End Try
 
                             mssmvmj()
@@ -157,13 +162,17 @@ Partial Public Class J_CustTeltaDex1906
                             fgcode = config.cfgFITEMCODE
                             ' This uses the same save-and-force pattern on cfgFITEMCODE. It is
                             ' restored as soon as ITEMEDIT returns, before its result is checked.
-                            If rArr = rC1 Then a3 = rC1 : config.cfgFITEMCODE = 1 Else a3 = rC2
+                            Try
+                                If rArr = rC1 Then a3 = rC1 : config.cfgFITEMCODE = 1 Else a3 = rC2
 
-                            '입력모드 진입
-                            XBCTCHLT = False
-                            Raa = fpS.Cells(dixx, a3).Text
-                            MMgu = ""
-                            ITC2 = MAINUT3.ITEMEDIT(0, Raa, MMgu, False, XBCTCHLT, False, False, 0, "")
+                                '입력모드 진입
+                                XBCTCHLT = False
+                                Raa = fpS.Cells(dixx, a3).Text
+                                MMgu = ""
+                                ITC2 = MAINUT3.ITEMEDIT(0, Raa, MMgu, False, XBCTCHLT, False, False, 0, "")
+                            Finally
+                                config.cfgFITEMCODE = fgcode
+                            End Try
                             ' ItemArr is filled from the result on every return, including when
                             ' the check below leaves the grid untouched.
                             ItemArr(0) = ITC2(0).ToString : ItemArr(1) = ITC2(1).ToString : ItemArr(2) = ITC2(2).ToString : config.cfgFITEMCODE = fgcode
@@ -296,6 +305,7 @@ Partial Public Class J_CustTeltaDex1906
             End Select
 
         Catch ex As Exception
+            lb안내.Text = StringPool.Get(2261006) & ex.Message : lb안내.ForeColor = Color.Red
         End Try
 
     End Sub
