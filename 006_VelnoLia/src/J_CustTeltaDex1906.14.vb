@@ -127,10 +127,12 @@ Partial Public Class J_CustTeltaDex1906
 
             If util.drVAL(fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("시리얼바코드연결여부", True, True)).Text, True) > 0 Then
 
-                ' This branch never sets 바코드2's Locked state, so the test sees whatever state the
-                ' cell already had. If it is editable, the cursor skips to 자동입력여부; otherwise it
-                ' lands on 바코드2.
-                If fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True)).Locked = False Then
+                fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True)).BackColor = aarg
+                fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True)).Locked = True
+
+                ' 바코드2 is locked just above. If it is locked, the cursor skips to 자동입력여부;
+                ' otherwise it lands on 바코드2.
+                If fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True)).Locked = True Then
                     fpS.SetActiveCell(CInt(ㅁㄴㅇㄹ), aapd.pos("자동입력여부", True, True))
                     fpS.AddSelection(CInt(ㅁㄴㅇㄹ), aapd.pos("자동입력여부", True, True), 1, 1)
                 Else
