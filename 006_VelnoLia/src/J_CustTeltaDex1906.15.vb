@@ -105,6 +105,7 @@ Partial Public Class J_CustTeltaDex1906
         Dim bGardview As Boolean
 
         Try
+            System.IO.Directory.CreateDirectory(시트)
             bGardview = util.cfg숫자("xml파일에 그리드선 설정", "칼럼", "") = 1
 
             For j = 0 To tmpFP.Sheets.Count - 1
@@ -162,13 +163,13 @@ Partial Public Class J_CustTeltaDex1906
 
         Dim cmd As OleDb.OleDbCommandBuilder
         ddate = ddate.Replace("'", "")
-        ddate = "'" & ddate
+        ddate = "'" & ddate & "'"
 
         Dim objConn As OleDb.OleDbConnection
         Dim da As OleDb.OleDbDataAdapter
         da = New OleDb.OleDbDataAdapter
         objConn = New OleDb.OleDbConnection(config.ConnStr)
-        sql1 = "Select autokey, 적요 From jnlday Where " & _
+        sql1 = "Select autokey, 적요, referbed, j_ddate From jnlday Where " & _
                "Autokey3=" & autokey3 & " And j_ddate = " & ddate & " and cashflagA='" & aapx & "'"
         da = New OleDb.OleDbDataAdapter(sql1, objConn)
         cmd = New OleDb.OleDbCommandBuilder(da)
