@@ -38,7 +38,7 @@ Partial Public Class J_CustTeltaDex1906
         ' the connection is opened only for the insert.
         With Me
             Dim cnn As New OleDbConnection(config.ConnStr)
-            Dim sql As String = "select temp0 from jgcommon where texta = '매입거래처임의지정' and temp1 = ? and tempa = ?"
+            Dim sql As String = "select temp0 from jgcommon where texta = '매입거래처임의지정' and temp1 = ? and temp0 = ?"
             Dim sa As New OleDbDataAdapter(sql, cnn)
             sa.SelectCommand.Parameters.AddWithValue("@temp1", atRow.ToString)
             sa.SelectCommand.Parameters.AddWithValue("@tempa", If(sNo, ""))
