@@ -122,6 +122,7 @@ Partial Public Class J_CustTeltaDex1906
             ' The connection stays open through the deduction, the numbering and the record write,
             ' and is closed before aave runs.
             conn = New OleDbConnection(ConnStr) : conn.Open() : aane = conn.CreateCommand
+            Try
 
             '/////////////////////////////////////////////////////////////////////////////////////////////////////////
             '재고]
@@ -146,7 +147,9 @@ Partial Public Class J_CustTeltaDex1906
 
             '/////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 
-            conn.Close()
+            Finally
+                conn.Close()
+            End Try
 
             '//////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
             '초과검수 취소]
@@ -174,7 +177,7 @@ Partial Public Class J_CustTeltaDex1906
 
         '/////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
         If Not (fpS.Cells(rowIndex, aapd.pos("구분", True, True)).Text = "출고") And _
-            Not (fpS.Cells(rowIndex, aapd.pos("구분", True, True)).Text = "반품") Or CDbl(fpS.Cells(rowIndex, aapd.pos("상태", True, True)).Text) = 1 Then skip = True
+            Not (fpS.Cells(rowIndex, aapd.pos("구분", True, True)).Text = "반품") Or drVAL(fpS.Cells(rowIndex, aapd.pos("상태", True, True)).Text, True) = 1 Then skip = True
 
         '/////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
         If skip = False Then
@@ -242,9 +245,9 @@ Partial Public Class J_CustTeltaDex1906
                             fpS.Cells(rowIndex, col).BackColor = ColorTranslator.FromHtml("LemonChiffon")
                         Next
                         '색변경]
-                        If CDbl(fpS.Cells(rowIndex, aapd.pos("입력출고", True, True)).Text) > 0 Then
+                        If drVAL(fpS.Cells(rowIndex, aapd.pos("입력출고", True, True)).Text, True) > 0 Then
                             fpS.Cells(rowIndex, aapd.pos("구분", True, True)).ForeColor = Color.OrangeRed : fpS.Cells(rowIndex, aapd.pos("입력출고", True, True)).ForeColor = Color.OrangeRed
-                        ElseIf CDbl(fpS.Cells(rowIndex, aapd.pos("반품수량", True, True)).Text) > 0 Then
+                        ElseIf drVAL(fpS.Cells(rowIndex, aapd.pos("반품수량", True, True)).Text, True) > 0 Then
                             fpS.Cells(rowIndex, aapd.pos("구분", True, True)).ForeColor = Color.Blue : fpS.Cells(rowIndex, aapd.pos("입력출고", True, True)).ForeColor = Color.Blue
                         End If
 
@@ -321,14 +324,16 @@ Partial Public Class J_CustTeltaDex1906
                 If cancelled = False Then
                     .Item("재고수량") = 0
                     .Item("입력출고") = ""
-                    fpS.Cells(rowIndex, aapd.pos("재고수량", True, True)).Text = "" : status = ""
+                    status = ""
                     Try
                         ' If the update fails, the method returns at once and the grid keeps its
-                        ' earlier 구분 and colours; the 재고수량 cell has already been cleared.
+                        ' earlier 구분, colours and 재고수량 cell.
                         adapter.Update(table)
                     Catch ex As Exception
+                        conn.Close() : MsgBox(ex.Message)
                         Exit Sub
                     End Try
+                    fpS.Cells(rowIndex, aapd.pos("재고수량", True, True)).Text = ""
 
                     ' 구분 is set from the grid: a 입력출고 above zero gives 출고, otherwise a 반품수량 above
                     ' zero gives 반품, and with both at zero it is left as it is.
