@@ -26,6 +26,7 @@ Partial Public Class J_CustTeltaDex1906
         If config.cfgFWORK_renbenor = 0 Then
             MsgBox("", MsgBoxStyle.OkOnly)
             Me.Close()
+            Exit Sub
         End If
         If Not config.ChkPass("", 85, "") Then
             MsgBox("", MsgBoxStyle.OkOnly)
