@@ -31,12 +31,14 @@ Partial Public Class J_CustTeltaDex1906
                     ' ledger lookup below, so neither runs.
                     If erpCode = 0 Then
                         .Item("ERP차변명") = ""
+                        custConn.Close()
                         Exit Sub
                     End If
                     fpS.Cells(rowIndex, aapd.pos("ERP차변명", True, True)).Text = erpCode
                     custAdapter.Update(custTable)
                 End With
             End If
+            custConn.Close()
 
             ' Fields are read by position: 0 is the transaction date, 3 the category, 4 the signed
             ' amount and 7 the customer code.
@@ -45,6 +47,8 @@ Partial Public Class J_CustTeltaDex1906
                 Dim tranDate As String = fields(0)
                 Dim gureConn As OleDbConnection = New OleDbConnection(ConnStr)
                 gureConn.Open()
+                Dim scalar As String
+                Try
                 Dim gureCmd As OleDbCommand = gureConn.CreateCommand
                 Dim sql As String
 
@@ -123,8 +127,10 @@ Partial Public Class J_CustTeltaDex1906
                 gureCmd.CommandText = sql
                 ' NVL makes a null STR come back as '@'. If no row matches, ExecuteScalar gives
                 ' Nothing, and that is passed on to aatn as it is.
-                Dim scalar As String = gureCmd.ExecuteScalar
-                gureConn.Close()
+                scalar = gureCmd.ExecuteScalar
+                Finally
+                    gureConn.Close()
+                End Try
                 aatn(fpS, rowIndex, scalar)
 
 
