@@ -337,9 +337,10 @@ Partial Public Class J_CustTeltaDex1906
             fpS.Cells(iRow, mfpH.pos("다음약수령시간", True, True)).Text = 0
         Catch ex As Exception
             lb안내.Text = "상병 수령취소.접수 수령시간 update error" & ex.Message
+            Exit Sub
         End Try
-        ' Runs after the Try block whether or not it failed, so it replaces any error text the
-        ' Catch placed in lb안내.
+        ' Runs only when the Try block succeeded; on failure the Catch returns and its error text
+        ' stays in lb안내.
         lb안내.Text = "상병[" + fpS.Cells(iRow, mfpH.pos("환자명", True, True)).Text
     End Sub
     Private Sub btn법률수령실행_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
