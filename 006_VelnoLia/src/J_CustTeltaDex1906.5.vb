@@ -56,7 +56,7 @@ Partial Public Class J_CustTeltaDex1906
         Next
         If 선택됨 = False Then MsgBox(eaFkVdCf4(2236378)) : Exit Sub
 
-        Dim conn As New OleDb.OleDbConnection(ConnStr)
+        Using conn As New OleDb.OleDbConnection(ConnStr)
         conn.Open()
         Dim 연결순번 As Integer = 1
         aaqr -= 1
@@ -103,6 +103,7 @@ Partial Public Class J_CustTeltaDex1906
         For 행 As Integer = 해제시작행 To fpS.RowCount - 1
             fpS.Cells(행, aapd.pos("", True, True)).Value = False
         Next
+        End Using
     End Sub
 
 
