@@ -23,6 +23,7 @@ Partial Public Class J_CustTeltaDex1906
             Catch ex As Exception
                 lb안내.Text += e0.ms + ex.Message
                 lb안내.ForeColor = Color.Red
+                conn.Close()
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
             End Try
@@ -148,8 +149,8 @@ Partial Public Class J_CustTeltaDex1906
                         If fpS.Cells(i, ColMap.pos("가지급금번호", True, True)).Value = "완료" Then
                             fpS.Cells(i, ColMap.pos("가지급금번호", True, True)).Locked = True
                             fpS.Cells(i, ColMap.pos("잘잔고", True, True)).BackColor = aaCOLORJ
-                            fpS.Cells(i, ColMap.pos("거래일자", True, True)).BackColor = Nothing
-                            fpS.Cells(i, ColMap.pos("거래처코드", True, True)).Locked = False
+                            fpS.Cells(i, ColMap.pos("거래일자", True, True)).BackColor = aaCOLORJ
+                            fpS.Cells(i, ColMap.pos("거래처코드", True, True)).Locked = True
                         End If
                         If util.NullToNum(dr("RDAMT")) <= 0 And util.NullToNum(dr("CJUCNT")) = 0 Then
                             REM ------------------------------------------------------------------------- [가지급금 미처리 COLOR CODE]
