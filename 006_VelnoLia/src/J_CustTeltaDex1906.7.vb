@@ -21,13 +21,17 @@ Partial Public Class J_CustTeltaDex1906
         Dim cnt As Integer
         Dim strPro As String = "", strVal As String, strSubKeyName As String
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(12296) Then Exit Sub
-        For Each strSubKeyName In Registry.LocalMachine.OpenSubKey(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242296)).GetSubKeyNames
-            strVal = Registry.LocalMachine.OpenSubKey(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242402) & strSubKeyName).GetValue(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242510))
+        Using parentKey As RegistryKey = Registry.LocalMachine.OpenSubKey(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242296))
+        For Each strSubKeyName In parentKey.GetSubKeyNames
+            Using subKey As RegistryKey = Registry.LocalMachine.OpenSubKey(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242402) & strSubKeyName)
+                strVal = subKey.GetValue(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242510))
+            End Using
             If Microsoft.VisualBasic.Left$(strVal, 4) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242536) Then
                 strPro = strPro & strVal & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242548)
                 cnt = cnt + 1
             End If
         Next
+        End Using
         If cnt > 1 Then
             If MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242556) & cnt.ToString & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242606) & strPro & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242648), MsgBoxStyle.YesNo, enOkNhWuVuCNOPbMVj.eaFkVdCf4(2242704)) = MsgBoxResult.No Then Exit Sub
         End If
