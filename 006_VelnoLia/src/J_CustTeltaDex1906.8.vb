@@ -39,6 +39,7 @@ Partial Public Class J_CustTeltaDex1906
         Dim vv As String
         Dim bFound As Boolean
         Dim count As Integer = 0
+        Dim dbcn2 As OleDbConnection = Nothing
 
         Try
 
@@ -70,7 +71,7 @@ Partial Public Class J_CustTeltaDex1906
                 Exit Sub
             End If
 
-            Dim dbcn2 As OleDbConnection = New OleDbConnection(ConnStr)
+            dbcn2 = New OleDbConnection(ConnStr)
 
             Dim cmd As OleDbCommand = dbcn2.CreateCommand
 
@@ -166,11 +167,11 @@ Partial Public Class J_CustTeltaDex1906
                     vv = vv & util.STRZERO(bankid, 5)
                     vv = vv & util.STRZERO(util.NullToNum(ds.Tables(0).Rows(0).Item("파일건수+2")), 30)
 
-                    Dim 피보험자 As String = ds.Tables(2).Rows(idx).Item("피보험자")
-                    Dim 납부자 As String = ds.Tables(2).Rows(idx).Item("납부자")
-                    Dim 통장번호 As String = ds.Tables(2).Rows(idx).Item("계좌번호")
-                    Dim 은행코드 As String = ds.Tables(2).Rows(idx).Item("은행코드")
-                    Dim 예금주 As String = ds.Tables(2).Rows(idx).Item("예금주")
+                    Dim 피보험자 As String = ds.Tables(2).Rows(idx).Item("피보험자").ToString
+                    Dim 납부자 As String = ds.Tables(2).Rows(idx).Item("납부자").ToString
+                    Dim 통장번호 As String = ds.Tables(2).Rows(idx).Item("계좌번호").ToString
+                    Dim 은행코드 As String = ds.Tables(2).Rows(idx).Item("은행코드").ToString
+                    Dim 예금주 As String = ds.Tables(2).Rows(idx).Item("예금주").ToString
 
                     ' The INSERT lists 33 columns and has 17 "?" markers. OLE DB binds these by
                     ' position, so the AddWithValue calls below must stay in the same order as the
@@ -233,11 +234,10 @@ Partial Public Class J_CustTeltaDex1906
                     cmd.Parameters.AddWithValue("?", ds.Tables(2).Rows(idx).Item("계좌번호"))
                     cmd.Parameters.AddWithValue("?", ds.Tables(2).Rows(idx).Item("예금주"))
                     ' 청약금, 건정감대보험료 and 순보험료 fill 수납금액, 수납금액2 and 출금금액. Here the value goes through
-                    ' CStr, which throws on DBNull, unlike the NullToNum used when the keys were
-                    ' built.
-                    cmd.Parameters.AddWithValue("?", util.drVAL(CStr(ds.Tables(2).Rows(idx).Item("청약금")), True))
-                    cmd.Parameters.AddWithValue("?", util.drVAL(CStr(ds.Tables(2).Rows(idx).Item("건정감대보험료")), True))
-                    cmd.Parameters.AddWithValue("?", util.drVAL(CStr(ds.Tables(2).Rows(idx).Item("순보험료")), True))
+                    ' NullToNum, as when the keys were built, and then through CStr.
+                    cmd.Parameters.AddWithValue("?", util.drVAL(CStr(util.NullToNum(ds.Tables(2).Rows(idx).Item("청약금"))), True))
+                    cmd.Parameters.AddWithValue("?", util.drVAL(CStr(util.NullToNum(ds.Tables(2).Rows(idx).Item("건정감대보험료"))), True))
+                    cmd.Parameters.AddWithValue("?", util.drVAL(CStr(util.NullToNum(ds.Tables(2).Rows(idx).Item("순보험료"))), True))
                     ' 최초입력일 is today's local date in yyyyMMdd form.
                     cmd.Parameters.AddWithValue("?", System.DateTime.Now.ToString("yyyyMMdd"))
 
@@ -280,6 +280,11 @@ Partial Public Class J_CustTeltaDex1906
             히스토리저장(sendGubun, bankid, 30, 1, xID & "," & Dns.GetHostName(), cb은행명.Text & "|" & ex.ToString, J_DateFormat(출금이체일자), J_DateFormat(자동이체신청만료일시))
 
             isErrorExist = True
+
+        Finally
+            If dbcn2 IsNot Nothing Then
+                dbcn2.Dispose()
+            End If
 
         End Try
 
