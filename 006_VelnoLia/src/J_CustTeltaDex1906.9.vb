@@ -167,6 +167,7 @@ Partial Public Class J_CustTeltaDex1906
                             SmynCd = SmynCd.Substring(2, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251364) + SmynCd.Substring(4, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251370) + SmynCd.Substring(6, 2)
 
                             Dim w_CON As New OleDbConnection(config.ConnStr)
+                            Try
                             w_CON.Open()
                             Dim dbCmd As OleDbCommand = w_CON.CreateCommand()
 
@@ -225,10 +226,12 @@ Partial Public Class J_CustTeltaDex1906
                             dbCmd.CommandText = ch_sql
 
                             Dim w_CODE As String = CStr(dbCmd.ExecuteScalar())
-                            w_CON.Close()
 
                             aaps = w_CODE
                             Call aatn(fpS, i, aaps)
+                            Finally
+                                w_CON.Close()
+                            End Try
                         End If
 
                         fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253682), True, True)).Text = aapt
