@@ -496,7 +496,7 @@ Public Class J_HPevent
                 Try
                     ' Each row gets its own connection. A failure is swallowed and not counted, so
                     ' the final message reports only the rows that were updated.
-                    Dim conn As New OleDb.OleDbConnection(config.HostConnStr)
+                    Using conn As New OleDb.OleDbConnection(config.HostConnStr)
                     conn.Open()
                     Dim cmds As OleDb.OleDbCommand = conn.CreateCommand()
                     cmds.CommandText = "UPDATE CalendarOneDayEvent SET result = 99, etc=NOW() where ID = ?"
@@ -505,6 +505,7 @@ Public Class J_HPevent
                     cmds.Parameters.AddWithValue("@ID", CLng(fpS.Cells(row, fp회사.pos("ID", True, True)).Text))
                     cmds.ExecuteNonQuery()
                     conn.Close()
+                    End Using
                     cnt삭제 = cnt삭제 + 1
                 Catch ex As Exception
                 End Try
@@ -547,10 +548,10 @@ Public Class J_HPevent
         Dim ActiveRow = fpS.ActiveRowIndex
         Dim ActiveCol = fpS.ActiveColumnIndex
         Try
-            Dim conn As New OleDb.OleDbConnection(config.HostConnStr)
+            Dim 비고저장날짜 As String
+            Using conn As New OleDb.OleDbConnection(config.HostConnStr)
             conn.Open()
             Dim cmds As OleDb.OleDbCommand = conn.CreateCommand()
-            Dim 비고저장날짜 As String
             ' An empty remark also clears the stored date. Otherwise the date is today's date,
             ' formatted yyyy-MM-dd.
             If tb비고.Text = "" Then
@@ -569,6 +570,7 @@ Public Class J_HPevent
             cmds.Parameters.AddWithValue("@ID", CLng(fpS.Cells(ActiveRow, fp회사.pos("ID", True, True)).Text))
             cmds.ExecuteNonQuery()
             conn.Close()
+            End Using
 
             ' The grid cells are updated only after ExecuteNonQuery succeeds. This keeps the grid
             ' in step with the database without a full reload.
@@ -577,7 +579,9 @@ Public Class J_HPevent
 
             MsgBox("비고가 저장되었습니다.", MsgBoxStyle.OkOnly, Nothing)
         Catch ex As Exception
-
+            lb비고저장날짜.Text = fpS.Cells(ActiveRow, fp회사.pos("비고저장날짜", True, True)).Text
+            lb비고저장날짜.Visible = (lb비고저장날짜.Text <> "")
+            MsgBox("비고를 저장하지 못했습니다." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
 
     End Sub
