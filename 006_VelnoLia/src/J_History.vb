@@ -184,7 +184,7 @@ Public Class J_History
                 Dim dr As DataRowView = ds.DefaultView(i)
                 telCfg = NullToStr(dr("KangComy"))
                 ' The date column is rebuilt from KangComy slices joined with dots.
-                fp_Sheet1.Cells(i, 0).Value = SUBS(telCfg, 0, 3) & "." & SUBS(telCfg, 4, 2) & "." & SUBS(telCfg, 6, 5)
+                fp_Sheet1.Cells(i, 0).Value = SUBS(telCfg, 1, 4) & "." & SUBS(telCfg, 5, 2) & "." & SUBS(telCfg, 7, 2)
                 Dim telXCODE = NullToStr(dr("KangMemType"))
                 ' Maps the KangMemType code to a Korean label. An unmatched code leaves the cell
                 ' empty.
