@@ -66,12 +66,12 @@ Partial Public Class J_LandefenCard
     ''' zz_Running is true.
     ''' </summary>
     Private Sub zkq(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        If zz_Running Then Exit Sub
+        If Not zz_Running Then Exit Sub
         WindowState = FormWindowState.Normal
         If zjn <> zjq And zjq <> "" Then cfg(zjm, zjq)
         If zjt <> zjw And zjw <> "" Then cfg(zjs, zjw)
         ' A checked rb여신 saves "N" and otherwise "Y", matching zks, where "Y" checks rb카드사.
-        If rb여신.Checked Then zkb = "Y" Else zkb = "N"
+        If rb여신.Checked Then zkb = "N" Else zkb = "Y"
         If zjz <> zkb Then cfg(zjy, zkb)
     End Sub
     Private Sub zkr(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -168,7 +168,7 @@ Partial Public Class J_LandefenCard
     ''' precedence over the default.
     ''' </summary>
     Private Sub zkt()
-        If Not zz_Running Then
+        If zz_Running Then
             Dim i As Integer
             Dim j As Integer
             Dim k As String
@@ -218,7 +218,7 @@ Partial Public Class J_LandefenCard
         Dim conPackage As OleDbConnection
         Dim tbl As DataTable
         Dim ssql As String
-        If Not zz_Running Then
+        If zz_Running Then
             Dim cmd As OleDbCommand
             Dim i As Integer
             Dim k As DataRowView
@@ -252,7 +252,7 @@ Partial Public Class J_LandefenCard
                 Next
             End If
 
-            ssql = "SELECT * FROM M_Company WHERE CAT_ETC = ?"
+            ssql = "SELECT * FROM M_Company WHERE COMPNAME = ?"
             adapter = New OleDbDataAdapter(ssql, conPackage)
             ' OLE DB binds "?" placeholders by position. If(zkk, "") keeps the parameter from
             ' carrying Nothing.
@@ -283,7 +283,7 @@ Partial Public Class J_LandefenCard
 
             zkj = 1
             ' The label shows compId followed by three dash-separated pieces of zkk.
-            lb회사정보.Text = compId & "  " & SUBS(zkk, 0, 3) & "-" & SUBS(zkk, 4, 2) & "-" & SUBS(zkk, 6, 5)
+            lb회사정보.Text = compId & "  " & SUBS(zkk, 1, 3) & "-" & SUBS(zkk, 4, 2) & "-" & SUBS(zkk, 6, 5)
         End If
 
     End Sub
@@ -327,7 +327,7 @@ Partial Public Class J_LandefenCard
 
             ' When 재조립 is True, the database is copied to a name prefixed with 원본, overwriting any
             ' earlier copy.
-            If 재조립 Then File.Copy(zkh & mdbName, zkh & "\" & "원본" & mdbName, True)
+            If 재조립 Then File.Copy(zkh & "\" & mdbName, zkh & "\" & "원본" & mdbName, True)
 
             If Not File.Exists(exePath) Then
                 MsgBox("프로그램이 다운로드 된 폴더로 이동 후 수행 하십시요" & vbCrLf & _
@@ -352,7 +352,7 @@ Partial Public Class J_LandefenCard
     Private Sub zkw(ByVal show As Boolean)
         pb시디.Visible = show
         If show Then
-            Me.Cursor = Cursors.Arrow
+            Me.Cursor = Cursors.WaitCursor
         Else
             Me.Cursor = Cursors.Default
         End If
