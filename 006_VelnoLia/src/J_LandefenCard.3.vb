@@ -169,7 +169,7 @@ Partial Public Class J_LandefenCard
         strFileName = "CARDDATA_LANDEFEN.mdb"
         ' A missing file stops registration before anything is copied or the setup tool is
         ' started.
-        If Not System.IO.File.Exists(strFileName) Then
+        If Not System.IO.File.Exists(zkh + "\" + strFileName) Then
             MsgBox("아이디등록용 DB파일이 없습니다.", MsgBoxStyle.Critical, "알림")
             Exit Sub
         End If
@@ -178,11 +178,11 @@ Partial Public Class J_LandefenCard
         ' The copy runs only when bCopy is True after the download call; the True argument
         ' overwrites any existing copy under \BIN\.
         If bCopy = True Then
-            System.IO.File.Copy(zkh + strFileName, zkh + "\BIN\" + strFileName, True)
+            System.IO.File.Copy(zkh + "\" + strFileName, zkh + "\BIN\" + strFileName, True)
         End If
 
 
-        If Not System.IO.File.Exists(dbFileName) Then
+        If Not System.IO.Directory.Exists(dbFileName) Then
             MsgBox("DB파일이 없습니다.", MsgBoxStyle.Critical, "알림")
             Exit Sub
         End If
