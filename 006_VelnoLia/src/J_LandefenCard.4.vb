@@ -40,7 +40,7 @@ Partial Public Class J_LandefenCard
         cnt = (JProgressBar.Value / JProgressBar.Maximum) * 100
         lbPer.Text = cnt.ToString & "%"
 
-        Dim dbconn As New OleDbConnection(config.ConnStr)
+        Using dbconn As New OleDbConnection(config.ConnStr)
         dbconn.Open()
         Dim dbcmd As OleDbCommand = dbconn.CreateCommand
 
@@ -63,7 +63,7 @@ Partial Public Class J_LandefenCard
                 If dsData.Tables(2).Rows(i2).Item("분류코드") = "" Then
                     Dim bExist As Boolean = True
                     For j2 As Integer = 0 To aApplyDate.Length - 1
-                        If String.Concat(aApplyDate(j2)) = dsData.Tables(2).Rows(i2).Item("적용도로명주소") Then
+                        If String.Concat(aApplyDate(j2)) = dsData.Tables(2).Rows(i2).Item("도로명주소") Then
                             bExist = False
                             aApplyCnt(j2) += 1
                             Exit For
@@ -156,8 +156,8 @@ Partial Public Class J_LandefenCard
                             strSQL += " sig_bjd_cd, sig_buld_nm, Reserved_field_10, pvdr_id, reg_date)"
                             strSQL += " values ("
                             strSQL += "" & zkj & ""
-                            strSQL += ", N'" & Replace(dsData.Tables(2).Rows(i2).Item("적용도로명주소").ToString, "'", "''") & ""
-                            strSQL += "', N'" & Replace(dsData.Tables(2).Rows(i2).Item("applyCnt").ToString, "'", "''") & "'"
+                            strSQL += ", N'" & Replace(tmpName, "'", "''") & ""
+                            strSQL += "', N'" & aApplyCnt(j) & "'"
                             strSQL += ", N'" & Replace(dsData.Tables(2).Rows(i2).Item("bd_mgt_sn").ToString, "'", "''") & "'"
                             strSQL += ", N'" & Replace(dsData.Tables(2).Rows(i2).Item("sig_cd").ToString, "'", "''") & "'"
                             strSQL += ", N'" & Replace(dsData.Tables(2).Rows(i2).Item("emd_cd").ToString, "'", "''") & "'"
@@ -196,6 +196,7 @@ Partial Public Class J_LandefenCard
         Else
             J_config.isErrorExist = True
         End If
+        End Using
 
         Dim files As String
         For Each files In System.IO.Directory.GetFiles(J_config.landefenFolderPath, "*.xml", System.IO.SearchOption.TopDirectoryOnly)
