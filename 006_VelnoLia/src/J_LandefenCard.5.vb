@@ -87,7 +87,7 @@ Partial Public Class J_LandefenCard
                     fpS.Cells(j, zke.pos("승인번호", True, True)).Value = TRA(drVAL(NullToStr(.Item("승인번호")), True), , , 0, -1)
                     fpS.Cells(j, zke.pos("거래구분", True, True)).Value = TRA(drVAL(NullToStr(.Item("거래구분")), True), , , 0, -1)
 
-                    취소 = NullToStr(.Item("거래구분"))
+                    취소 = NullToStr(.Item("거래구분일"))
                     Dim xxdt2 As Date = Date.Parse(취소)
 
                     fpS.Cells(j, zke.pos("거래구분일", True, True)).Value = 취소 & Chr(13) & YOIL(xxdt2, False) & ")"
