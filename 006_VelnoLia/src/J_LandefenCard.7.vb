@@ -181,8 +181,8 @@ Partial Public Class J_LandefenCard
     End Sub
     Private Sub zls(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132486))
-            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132502))
+            dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132486))
+            dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132502))
         Catch ex As Exception
 
         End Try
