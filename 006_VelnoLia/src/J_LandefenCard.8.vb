@@ -38,18 +38,12 @@ Partial Public Class J_LandefenCard
         ' This fragment opens by closing the ZA_TYPE pattern that WORKQUERY2 leaves open after
         ' zkj, so the two strings form valid SQL only when joined in this order.
         WORKQUERY1 = "%' and ZA_Title like '%" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
                      "%' "
 
         ' ZA_drMCU is sign-flipped in SQL as 만족도반영금액, so the totals below work on the negated
         ' value; BETWEEN includes both strFrom and strTo.
         WORKQUERY2 = "select *, '' from (" & _
-                     "select ZA_Title, ZA_drOrd,  ZA_drOrdTime, ZA_drCanTime, ZA_MCU, ZA_drCanMemo, ZA_drOrdMemo, ZA_drOrdRsv, ZA_AD, ZA_drVAL, ZA_drMCU*-1 as 만족도반영금액, ZA_DrCanYN, ZA_drCanDate, '' as 만족도반영취소금액" & _
+                     "select ZA_Title, ZA_drOrd,  ZA_drOrdTime, ZA_drCanTime, ZA_MCU, ZA_drCanMemo, ZA_drOrdMemo, ZA_drOrdRsv, ZA_AD, ZA_drVAL, ZA_drMCU*-1 as 만족도반영금액, ZA_DrCanYN, ZA_drCanDate, '' as 만족도반영취소금액, " & searchZA_drOrdClass & _
                      " from TBZA " & _
                      " where " & searchZA_drOrdClass & _
                      " between '" & strFrom & _
@@ -103,9 +97,14 @@ Partial Public Class J_LandefenCard
                     Me.fpS.Cells(i, Me.zke.pos("총판금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("ZA_drVAL")), True), "총판", "Y", 0, -1)
 
                     Dim tempYMD2 As String = util.NullToStr(.Item("ZA_drCanTime"))
-                    Dim tempDT2 As Date = Date.Parse(tempYMD2)
+                    Dim tempDT2 As Date
 
-                    Me.fpS.Cells(i, Me.zke.pos("결제시각", True, True)).Value = tempYMD2 & "(" & util.YOIL(tempDT2, False) & ")"
+                    If tempYMD2 <> "" Then
+                        tempDT2 = Date.Parse(tempYMD2)
+                        Me.fpS.Cells(i, Me.zke.pos("결제시각", True, True)).Value = tempYMD2 & "(" & util.YOIL(tempDT2, False) & ")"
+                    Else
+                        Me.fpS.Cells(i, Me.zke.pos("결제시각", True, True)).Value = ""
+                    End If
                     Me.fpS.Cells(i, Me.zke.pos("MCU", True, True)).Value = util.NullToStr(.Item("ZA_MCU")) ' 만족도코드 
 
                     ' Totals use the negated amount: rows 5000 and -2000 give totalSum 3000 and
@@ -171,14 +170,6 @@ Partial Public Class J_LandefenCard
         ZA_taName = ZA_taName.Replace("'", "''")
 
         WORKQUERY1 = "   and ZA_Title like '%" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
-                     "" & searchZA_Title & _
                      "%' "
 
         WORKQUERY2 = "select * from (" & _
@@ -238,7 +229,8 @@ Partial Public Class J_LandefenCard
                     totalCount = totalCount + 1
 
                     Dim dz1 As Decimal = util.NullToNum(.Item("ZA_drMCU"))
-                    Me.fpS.Cells(i, Me.zke.pos("요일", True, True)).Value = util.NullToStr(.Item("YOIL")) ' YOIL
+                    Me.fpS.Cells(i, Me.zke.pos("요일", True, True)).Value = util.YOIL(Date.Parse(tempYMD2), False) ' YOIL
+                    Me.fpS.Cells(i, Me.zke.pos("취소요부", True, True)).Value = IIf(util.NullToStr(.Item("ZA_DrCanYN")) = "Y", "취소", "")
 
                     ' The branch depends on the text already in the 취소요부 cell: cancelled rows show
                     ' the amount in red and add to cancelSum and cancelCount, others are shown in
@@ -281,8 +273,8 @@ Partial Public Class J_LandefenCard
     End Sub
 
     ''' <summary>
-    ''' Copies fpS cell by cell into fpCopyS on a new FpSpread, then calls zme; errors from the copy
-    ''' are swallowed, so zme still runs on whatever was copied.
+    ''' Copies fpS cell by cell into fpCopyS on a new FpSpread, then calls zme; an error from the copy
+    ''' is shown and zme is not run.
     ''' </summary>
     Private Sub bt액셀출력_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt액셀출력.Click
         Dim drpath As String = util.F엑셀파일저장폴더() ' 폴더 지정
@@ -304,6 +296,8 @@ Partial Public Class J_LandefenCard
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         Try
             zme()
