@@ -104,6 +104,10 @@ Partial Public Class J_LandefenCard
 			Cursor = Cursors.Arrow : SignForm.Close() : util.F에러리포트(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2135456) & ex.Message, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2135472), False)
 			MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2135506) & ex.Message) : Return False
 		End Try
+		If saved = False Then
+			Cursor = Cursors.Arrow : SignForm.Close()
+			MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2135506)) : Return False
+		End If
 		Dim v As Object
 		' WaitForExit blocks the UI until the program ends, so f02 is not deleted while it is
 		' still being read.
