@@ -154,6 +154,7 @@ Partial Public Class J_LandefenCard1906
                 Continue For
             End Try
         Next
+        cn.Dispose()
         Dim sss = J_fnc_pmh(2158338) & insertResult.ToString
         MsgBox(sss)
 
