@@ -46,7 +46,7 @@ Partial Public Class J_LandefenCard1906
 
         If zqv = "" Then
             strFROM = "where 상태 <> 'ZZ' and 거래일>='" & sFDate & "' and 거래일<='" & sTDate & "' " & vbCrLf & _
-               "AND  매출처='" & sTDate & "' AND 적요=''  order by 거래일, 시간, 번호 "
+               "AND  매출처=? AND 적요=''  order by 거래일, 시간, 번호 "
         ElseIf zqv = "" Then
             strFROM = "" & sFDate & "" & sTDate & ""
         Else
@@ -55,9 +55,12 @@ Partial Public Class J_LandefenCard1906
                "AND  매출처='" & zqv & "' AND 적요=''  order by 거래일, 시간, 번호 "
         End If
 
-        mySql = "Select *, 거래처 from 거래원장 " & vbCrLf & strFROM & vbCrLf & " limit " & zry & ", 20 " & Str거래처 & ""
+        mySql = "Select *, 거래처 from 거래원장 " & vbCrLf & strFROM & vbCrLf & " limit " & zry & ", 20 "
 
         MyDa = New OleDbDataAdapter(mySql, MyCn)
+        If zqv = "" Then
+            MyDa.SelectCommand.Parameters.AddWithValue("?", Str거래처)
+        End If
         MyCb = New OleDbCommandBuilder(MyDa)
         MyDt = New Data.DataTable
         MyDa.Fill(MyDt)
