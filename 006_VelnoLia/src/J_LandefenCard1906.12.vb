@@ -145,6 +145,7 @@ Partial Public Class J_LandefenCard1906
 				lb카드내역안내.Text = "여신사 내역입니다."
 			End If
 		End If
+		ttt.Dispose()
 
 	End Sub
 
