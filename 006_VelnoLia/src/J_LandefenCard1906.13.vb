@@ -75,7 +75,7 @@ Partial Public Class J_LandefenCard1906
 
         ' Seven placeholders are added after any sumKind ones, so the bound values follow the text
         ' order.
-        If mysearch <> "" Then
+        If mysearch <> "" AndAlso sumKind <> "일자별합계" AndAlso sumKind <> "거래처별합계" Then
             strSQL = strSQL & " AND (거래처명 LIKE ? " & _
                                         " OR B.순상호 LIKE ? " & _
                                         " OR A.순상호 LIKE ? " & _
@@ -94,13 +94,13 @@ Partial Public Class J_LandefenCard1906
 
         End If
 
-        ' Index 1 keeps only rows with non-zero 금액; every other index adds no condition.
+        ' Index 1 keeps only rows with non-zero 금액 in the detail mode; every other case adds no condition.
         Select Case Me.cb검색.SelectedIndex
 
             Case 0
 
             Case 1
-                strSQL = strSQL + " AND a.금액 <> 0 "
+                If sumKind <> "일자별합계" AndAlso sumKind <> "거래처별합계" Then strSQL = strSQL + " AND a.금액 <> 0 "
 
             Case Else
 
@@ -191,8 +191,9 @@ Partial Public Class J_LandefenCard1906
                     Dim dstr3 As String
 
                     dstr3 = util.NullToStr(.Item("전표입력일자"))
-                    Dim dt3 As DateTime = DateTime.Parse(dstr3)
-                    fpS.Cells(i, colMap.pos("전표입력일자", True, True)).Value = dstr3 + " " + util.YOIL(dt3, False) + ")"
+                    Dim dt3 As DateTime
+                    If dstr3 <> "" Then dt3 = DateTime.Parse(dstr3)
+                    fpS.Cells(i, colMap.pos("전표입력일자", True, True)).Value = If(dstr3 = "", "", dstr3 + " " + util.YOIL(dt3, False) + ")")
                     fpS.Cells(i, colMap.pos("결의번호", True, True)).Value = util.NullToStr(.Item("결의번호"))
 
                     ' The test reads the amount back from the formatted cell; a zero amount leaves
