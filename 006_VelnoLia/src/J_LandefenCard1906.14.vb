@@ -127,8 +127,12 @@ Partial Public Class J_LandefenCard1906
 
                     Dim t입금시간 As String = util.NullToStr(.Item("입금시간"))
                     ' 입금시간 is read as HHmmss: "093015" becomes "09:30:15", and a shorter value
-                    ' throws as above.
-                    fpS.Cells(j, zrt.pos("입금시간", True, True)).Value = t입금시간.Substring(0, 2) & ":" & t입금시간.Substring(2, 2) & ":" & t입금시간.Substring(4, 2)
+                    ' is shown as it is.
+                    If t입금시간.Length >= 6 Then
+                        fpS.Cells(j, zrt.pos("입금시간", True, True)).Value = t입금시간.Substring(0, 2) & ":" & t입금시간.Substring(2, 2) & ":" & t입금시간.Substring(4, 2)
+                    Else
+                        fpS.Cells(j, zrt.pos("입금시간", True, True)).Value = t입금시간
+                    End If
 
                     fpS.Cells(j, zrt.pos("삼성카드번호", True, True)).Value = util.NullToStr(.Item("카드번호"))
 
@@ -212,7 +216,11 @@ Partial Public Class J_LandefenCard1906
                     End If
                     fpS.Cells(j, zrt.pos("거래처번호", True, True)).Text = util.NullToStr(.Item("주소지"))
                     fpS.Cells(j, zrt.pos("환자성명", True, True)).BackColor = Color.White
-                    fpS.Cells(j, zrt.pos("판매구분", True, True)).ForeColor = Color.Black
+                    If fpS.Cells(j, zrt.pos("판매구분", True, True)).Value <> "취  소" Then
+                        fpS.Cells(j, zrt.pos("판매구분", True, True)).ForeColor = Color.Black
+                    Else
+                        fpS.Cells(j, zrt.pos("판매구분", True, True)).ForeColor = Color.FromArgb(255, 0, 6)
+                    End If
                 End With
             Next
         Else
