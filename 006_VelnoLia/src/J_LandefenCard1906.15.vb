@@ -224,8 +224,14 @@ Partial Public Class J_LandefenCard1906
             MsgBox("에러발생..관리자 문의" & ex.Message) : Return False
         End Try
         '------------------------------
-        Dim proc As Object = System.Diagnostics.Process.Start(s실행경로, s전체경로)
-        proc.WaitForExit()
+        Try
+            Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(s실행경로, s전체경로)
+                proc.WaitForExit()
+            End Using
+        Catch ex As Exception
+            Me.Cursor = Cursors.Arrow : fmL.Close() : F에러리포트("엑셀변환 오류 : " & ex.Message, "J_LandefenCard1906.zvo", False)
+            MsgBox("에러발생..관리자 문의" & ex.Message) : Return False
+        End Try
         '-------------------------------
         Try : IO.File.Delete(s전체경로) : Catch ex As Exception : End Try
         '-------------------------------
@@ -248,7 +254,7 @@ Partial Public Class J_LandefenCard1906
         For row = 0 To fpS.RowCount - 1
 
             If Me.fpS.Cells(row, zrt.pos("비고", True, True)).Text <> "합계" And _
-               Me.fpS.Cells(row, zrt.pos("비고", True, True)).Text <> "1" Or _
+               Me.fpS.Cells(row, zrt.pos("비고", True, True)).Text <> "1" And _
                Me.fpS.Cells(row, zrt.pos("비고", True, True)).Text <> "2" Then
                 For col = zsf To Me.fpS.ColumnCount - 1
                     If Me.fpS.Cells(row, col).BackColor <> zss And _
@@ -309,7 +315,7 @@ Partial Public Class J_LandefenCard1906
         ' leading columns.
         For col = zsf To Me.fpS.ColumnCount - 1
             If Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "합계" And _
-            Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "1" Or _
+            Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "1" And _
             Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "2" Then
                 Me.fpS.Cells(iRow1, col).BackColor = zsu
                 Me.fp.FocusRenderer = Nothing
@@ -324,7 +330,7 @@ Partial Public Class J_LandefenCard1906
         ' cells keep their lock.
         If iCol1 > zsn Then
             If Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "합계" And _
-               Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "1" Or _
+               Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "1" And _
                Me.fpS.Cells(iRow1, zrt.pos("비고", True, True)).Text <> "2" Then
                 Me.fpS.Cells(iRow1, iCol1).Locked = True
                 Me.fp.FocusRenderer = Nothing
