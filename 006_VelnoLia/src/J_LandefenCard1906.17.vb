@@ -21,8 +21,8 @@ Partial Public Class J_LandefenCard1906
     ''' <summary>
     ''' Handles each key release on the grid: it reports the current cell in Label4, leaves edit
     ''' mode, and on Enter runs the lookup that belongs to the active column, writes the result into
-    ''' the row and moves the cursor on. Any exception is absorbed by the outer Catch, so a row may
-    ''' be left partly filled.
+    ''' the row and moves the cursor on. Any exception is caught by the outer Catch and shown in
+    ''' lb안내, so a row may be left partly filled.
     ''' </summary>
     Private Sub fp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyUp
         Dim vR = fp.ActiveSheet.ActiveRowIndex, vC = fp.ActiveSheet.ActiveColumnIndex
@@ -152,6 +152,8 @@ Partial Public Class J_LandefenCard1906
                                 ' and name already written to the row stay in place.
                                 lb안내.Text = "거래처오류 :" + ze.Message
                                 lb안내.ForeColor = System.Drawing.Color.Red
+                            Finally
+                                If dbcon IsNot Nothing Then dbcon.Close()
                             End Try
                             Call VGRID_EDITMODE()
                         Case zsi, zsj
@@ -234,10 +236,10 @@ Partial Public Class J_LandefenCard1906
                             Dim vbx(2) As String
                             vbx(0) = brw.retArr(0, 0) : vbx(1) = brw.retArr(0, 1) : vbx(2) = brw.retArr(0, 2)
                             If drVAL(vbx(0), True) <= 0 Then Exit Sub
-                            ' The browse result's second column goes into the hidden expiry-number
-                            ' cell and its first column into the visible expiry cell.
-                            fpS.Cells(vR, zrt.pos("유통기한번호", True, True)).Text = vbx(1).ToString
-                            fpS.Cells(vR, zrt.pos("유통기한", True, True)).Text = vbx(0).ToString
+                            ' The browse result's first column goes into the hidden expiry-number
+                            ' cell and its second column into the visible expiry cell.
+                            fpS.Cells(vR, zrt.pos("유통기한번호", True, True)).Text = vbx(0).ToString
+                            fpS.Cells(vR, zrt.pos("유통기한", True, True)).Text = vbx(1).ToString
                             If Convert.ToInt32(zrg(2)) = 1 Then
                                 zqx(4) = vbx(0).ToString
                                 If zqw(4) <> zqx(4) Then zqw(4) = vbx(0).ToString : zqw(5) = vbx(1).ToString
@@ -268,10 +270,14 @@ Partial Public Class J_LandefenCard1906
                 rvnd = CInt(vbx(0).ToString)
                 Try
                     dbcon = New OleDb.OleDbConnection(ConnStr) : dbcon.Open()
-                    ' If the read fails, guraeGubun keeps the value it had before; on this path it
-                    ' is normally still 0, so the partner is rejected below.
+                    ' If the read fails, the error is shown in red and nothing is written.
                     guraeGubun = DBUtil.GuraeReadFast(dbcon, 17113, rvnd, False, False).ToString
                 Catch ze
+                    lb안내.Text = "거래처오류 :" + ze.Message
+                    lb안내.ForeColor = System.Drawing.Color.Red
+                    Exit Sub
+                Finally
+                    If dbcon IsNot Nothing Then dbcon.Close()
                 End Try
                 ' Only type 33 is accepted as a credit partner; any other type leaves both credit
                 ' cells unchanged.
@@ -291,6 +297,8 @@ Partial Public Class J_LandefenCard1906
                 Call VGRID_EDITMODE()
             End If
         Catch ex As Exception
+            lb안내.Text = "오류 :" + ex.Message
+            lb안내.ForeColor = System.Drawing.Color.Red
 
         End Try
     End Sub
