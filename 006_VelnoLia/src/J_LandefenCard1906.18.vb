@@ -60,7 +60,7 @@ Partial Public Class J_LandefenCard1906
 			' Only columns past zsn reach the locking rules.
 			If zc2 > zsn Then
 				'예외값 수정불가
-				If fpS.Cells(zcl, zrt.pos("정책유형", True, True)).Text <> "성분" And fpS.Cells(zcl, zrt.pos("포함제외", True, True)).Text <> "포함" Or fpS.Cells(zcl, zrt.pos("포함제외", True, True)).Text <> "제외" Then
+				If fpS.Cells(zcl, zrt.pos("정책유형", True, True)).Text <> "성분" Or (fpS.Cells(zcl, zrt.pos("포함제외", True, True)).Text <> "포함" And fpS.Cells(zcl, zrt.pos("포함제외", True, True)).Text <> "제외") Then
 					fpS.Cells(zcl, zc2).Locked = True
 					fp.FocusRenderer = Nothing
 				Else
