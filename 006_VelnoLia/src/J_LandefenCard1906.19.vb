@@ -268,9 +268,10 @@ Partial Public Class J_LandefenCard1906
         Dim cn As New OleDbConnection(ConnStr)
         cn.Open()
         zpt = cn.CreateCommand
+        Try
         ztk = 1
-        ' One connection and command are used for every voucher in this run and closed only after
-        ' the last row is posted.
+        ' One connection and command are used for every voucher in this run and closed when
+        ' posting ends.
         zth = zth - 1
 
         If chk한전표.Checked Then
@@ -282,6 +283,9 @@ Partial Public Class J_LandefenCard1906
                 zMbb = Item_Emp2(zMan1)
                 mjubun = Item_Name(zMan1)
                 zti = 0
+                ztb = False
+                ztc = False
+                ztd = False
                 ztj = False
                 For i = 0 To fpS.RowCount - 1
                     ' Only selected rows whose 관리번호 is 0 are considered for posting in grouped
@@ -289,7 +293,7 @@ Partial Public Class J_LandefenCard1906
                     If fpS.Cells(i, zrt.pos("", True, True)).Value = True And drVAL(fpS.Cells(i, zrt.pos("관리번호", True, True)).Value, True) = 0 Then
                         zCnt = drVAL(fpS.Cells(i, zrt.pos("비고", True, True)).Value, True)
                         mint = "신규"
-                        If zMjj = fpS.Cells(i, zsh).Text And Item_Etc2(zMan1) = fpS.Cells(i, zrt.pos("약칭", True, True)).Text And Item_Contact(zMan1) = fpS.Cells(i, zrt.pos("거래내용", True, True)).Text And (mjubun = fpS.Cells(i, zrt.pos("적요", True, True)).Text And cnt_list(zMan1) = 1 Or cnt_list(zMan1) > 1) Then
+                        If zMjj = fpS.Cells(i, zsh).Text And Item_Etc2(zMan1) = fpS.Cells(i, zrt.pos("거래처나이스", True, True)).Text And Item_Contact(zMan1) = fpS.Cells(i, zrt.pos("약칭", True, True)).Text And (mjubun = fpS.Cells(i, zrt.pos("거래내용", True, True)).Text And cnt_list(zMan1) = 1 Or cnt_list(zMan1) > 1) Then
                             cnt_i(zMan1) += 1
                             If cnt_list(zMan1) > 1 Then
                                 ztj = True
@@ -363,7 +367,10 @@ Partial Public Class J_LandefenCard1906
             Next
         End If
 
-        cn.Close()
+        Finally
+            zpt.Dispose()
+            cn.Close()
+        End Try
         ' After posting, the header checkbox and every row checkbox are cleared so the same rows
         ' are not selected for the next run.
         fpS.ColumnHeader.Cells(1, 0).Value = False
