@@ -433,11 +433,10 @@ Partial Public Class J_LandefenCard1906
         승인번호 = fpS.Cells(a, pos(encr.L(2173554), True, True)).Text
         승인일자 = fpS.Cells(a, pos(encr.L(2173566), True, True)).Text
 
-        ' Single quotes are doubled because the values are concatenated into the SQL. Substring(0,
-        ' 10) throws ArgumentOutOfRangeException when the approval date text is shorter than 10
-        ' characters.
+        ' Single quotes are doubled because the values are concatenated into the SQL. At most the
+        ' first 10 characters of the approval date text are used.
         If rb여신.Checked = True Then
-            csql = encr.L(2173578) & 카드구분코드 & encr.L(2173664) & 승인번호.Replace("'", "''") & encr.L(2173698) & 승인일자.Substring(0, 10).Replace("'", "''") & encr.L(2173738) & drVAL(CStr(금액), True) & ""
+            csql = encr.L(2173578) & 카드구분코드 & encr.L(2173664) & 승인번호.Replace("'", "''") & encr.L(2173698) & Microsoft.VisualBasic.Left(승인일자, 10).Replace("'", "''") & encr.L(2173738) & drVAL(CStr(금액), True) & ""
         Else
             카드명 = After(cb카드명.Text, encr.L(2173772))
             csql = encr.L(2173780) & 카드구분코드 & encr.L(2173864) & 승인번호.Replace("'", "''") & encr.L(2173898) & 카드명.Replace("'", "''") & encr.L(2173938) & drVAL(CStr(금액), True) & ""
@@ -546,6 +545,7 @@ Partial Public Class J_LandefenCard1906
                         tios = New TIOSHEET(상호, b)
 
                         tios.ShowDialog()
+                        tios.Dispose()
                         bln스킵 = False
 
                     Else
@@ -568,6 +568,7 @@ Partial Public Class J_LandefenCard1906
             If n처리건수 = 1 Then
                 Dim tiox As New TIOSHEET(상호, b)
                 tiox.ShowDialog()
+                tiox.Dispose()
                 bln스킵 = False
             Else
 
