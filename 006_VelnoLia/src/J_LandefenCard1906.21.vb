@@ -204,11 +204,10 @@ Partial Public Class J_LandefenCard1906
                 If fpS.Cells(i, MatchingCol.pos(Col_C, True, True)).Value = True Then
                     dMatchedYN = False
                     ' A row is skipped when its 책임부서 is neither 대리점 nor 대리점관리, when 매칭구분 equals 1,
-                    ' or when Col구분 already has text. 매칭구분 must be numeric text, because CDbl
-                    ' throws on anything else, including an empty cell.
+                    ' or when Col구분 already has text. A blank or non-numeric 매칭구분 reads as 0.
                     If (fpS.Cells(i, MatchingCol.pos(Col_책임부서, True, True)).Text <> "대리점" And _
-                        fpS.Cells(i, MatchingCol.pos(Col_책임부서, True, True)).Text <> "대리점관리") Or _
-                        CDbl(fpS.Cells(i, MatchingCol.pos(Col_매칭구분, True, True)).Text) = 1 Or _
+                        fpS.Cells(i, MatchingCol.pos(Col_책임부서, True, True)).Text <> "대리점관리") OrElse _
+                        Val(fpS.Cells(i, MatchingCol.pos(Col_매칭구분, True, True)).Text) = 1 OrElse _
                         fpS.Cells(i, Col구분).Text <> "" Then
 
                         ' Skipped rows are unticked so that only the rows passed to CardMatchRow
