@@ -237,11 +237,13 @@ Partial Public Class J_LandefenCard1906
                         If dr = MsgBoxResult.Yes Then
                             fm.mJunNo = 0
                         Else
+                            컨넥션.Close()
                             GoTo LX
                         End If
                     ElseIf (fm.mJunNo = -1 Or fm.mJunNo = 0) And fpS.Cells.Item(i, zrt.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2176022), True, True)).Text = "" Then
                         ' No voucher was chosen and there is nothing to clear, so the handler
                         ' simply ends.
+                        컨넥션.Close()
                         Exit Sub
 
                     End If
@@ -294,12 +296,13 @@ Partial Public Class J_LandefenCard1906
                         날짜3 = 날짜3 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2176564) & bigo & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2176572)
                         row(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2176580)) = 날짜3
                     End If
-                    ' A failed update ends the handler at once, so later rows are left
-                    ' unprocessed.
+                    ' A failed update is reported and that row is skipped; later rows are still
+                    ' processed.
                     Try
                         adapter.Update(dt)
                     Catch ex As Exception
-                        Exit Sub
+                        MsgBox(ex.Message)
+                        Continue For
                     End Try
 
                     ' util.NullToNum makes a null count as 0, so an unset column shows the mode's
