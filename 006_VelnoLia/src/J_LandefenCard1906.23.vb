@@ -131,27 +131,27 @@ Partial Public Class J_LandefenCard1906
         ' Opened before the Try, so a failure to open is not reported by its message box.
         conn.Open()
         cmd = conn.CreateCommand
-        cmd.Parameters.Add(mi.svr카드코드, OleDbType.VarChar, 10)
-        cmd.Parameters.Add(mi.svr구분, OleDbType.Integer)
-        cmd.Parameters.Add(mi.svr매입율, OleDbType.Integer)
-        cmd.Parameters.Add(mi.svr연회비, OleDbType.Integer)
-        cmd.Parameters.Add(mi.svr은행명, OleDbType.VarChar, 50)
         cmd.Parameters.Add(mi.svr전가맹점번호, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr사업자번호, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr예금주, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr은행명, OleDbType.VarChar, 50)
         cmd.Parameters.Add(mi.svr계좌번호, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr뒷계좌번호, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr정산내역, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr입금내역, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr결제주기, OleDbType.Integer)
-        cmd.Parameters.Add(mi.svr결제야중주말, OleDbType.Integer)
-        cmd.Parameters.Add(mi.svr결제연체일, OleDbType.Integer)
+        cmd.Parameters.Add(mi.svr예금주, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr사업자번호, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr카드코드, OleDbType.VarChar, 10)
+        cmd.Parameters.Add(mi.svr매입율, OleDbType.Integer)
+        cmd.Parameters.Add(mi.svr구분, OleDbType.Integer)
+        cmd.Parameters.Add(mi.svr연회비, OleDbType.Integer)
         cmd.Parameters.Add(mi.svr전화번호, OleDbType.VarChar, 50)
         cmd.Parameters.Add(mi.svr휴대폰번호, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr이메일, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr우편번호, OleDbType.VarChar, 50)
-        cmd.Parameters.Add(mi.svr주소, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr결제주기, OleDbType.Integer)
         cmd.Parameters.Add(mi.svr포인트적립율, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr뒷계좌번호, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr이메일, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr주소, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr우편번호, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr정산내역, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr입금내역, OleDbType.VarChar, 50)
+        cmd.Parameters.Add(mi.svr결제야중주말, OleDbType.Integer)
+        cmd.Parameters.Add(mi.svr결제연체일, OleDbType.Integer)
         cmd.Parameters.Add(mi.svr사용가능한도, OleDbType.Decimal)
         cmd.Parameters.Add(mi.svr사용잔여한도, OleDbType.Decimal)
         cmd.Parameters.Add(mi.svr기존사용금액, OleDbType.Decimal)
@@ -194,6 +194,9 @@ Partial Public Class J_LandefenCard1906
         cmd.Parameters(mi.svr우편번호).Value = 카드정보array(6)
         cmd.Parameters(mi.svr정산내역).Value = 카드정보array(9)
         cmd.Parameters(mi.svr입금내역).Value = 카드정보array(8)
+        For Each p As OleDbParameter In cmd.Parameters
+            If p.Value Is Nothing Then p.Value = DBNull.Value
+        Next
 
         Try
 
@@ -247,7 +250,7 @@ Partial Public Class J_LandefenCard1906
                 ' yields DBNull, and the failed conversion lands in the Catch.
                 Dim i As Integer = cmd.ExecuteScalar
                 Str계좌2 = i
-                cmd.CommandText = "update 카드 set " & mi.cd계좌번호 & "=" & "'" & CStr(i) & "'" & " ," & mi.cd전가맹점번호 & "=" & CStr(i)
+                cmd.CommandText = "update 카드 set " & mi.cd계좌번호 & "=" & "'" & CStr(i) & "'" & " ," & mi.cd전가맹점번호 & "=" & CStr(i) & " where 자동코드=" & CStr(i)
                 cmd.ExecuteNonQuery()
             End If
         Catch ex As Exception
@@ -324,9 +327,10 @@ Partial Public Class J_LandefenCard1906
             per = JProgressBar.Value / JProgressBar.Maximum * 100
             lbPer.Text = per.ToString & "% 처리중.."
 
-            ' Maximum is never reset here. Each run extends it by RowCount - 1 from whatever
-            ' earlier runs left, while Value keeps climbing with PerformStep.
-            JProgressBar.Maximum = JProgressBar.Maximum + fpS.RowCount - 1
+            ' Value and Maximum are reset on each run, so Value climbs from 0 with PerformStep
+            ' towards RowCount.
+            JProgressBar.Value = 0
+            JProgressBar.Maximum = fpS.RowCount
 
             Dim j As Integer
             '첨자는 0부터 시작 - > alis시트를 보면 잘 알수있음
@@ -338,10 +342,10 @@ Partial Public Class J_LandefenCard1906
                     Dim b통과 As Boolean
                     b통과 = False
                     ' And binds tighter than Or, so a row is skipped when it has a name and its
-                    ' code is not "X", or when 사용여부 is 1, or when the 거래처찾기열 cell has text. CDbl
-                    ' throws on a blank or non-numeric 사용여부 cell.
+                    ' code is not "X", or when 사용여부 is 1, or when the 거래처찾기열 cell has text. Val
+                    ' reads a blank or non-numeric 사용여부 cell as 0.
                     If fpS.Cells(j, fp1.pos(mi.svr거래처명, True, True)).Text <> "" And fpS.Cells(j, fp1.pos(mi.svr거래처코드, True, True)).Text <> "X" Or _
-                       CDbl(fpS.Cells(j, fp1.pos(mi.svr사용여부, True, True)).Text) = 1 Or _
+                       Val(fpS.Cells(j, fp1.pos(mi.svr사용여부, True, True)).Text) = 1 Or _
                        fpS.Cells(j, 거래처찾기열).Text <> "" Then
                         fpS.Cells(j, fp1.pos("선택", True, True)).Value = False
                         b통과 = True
