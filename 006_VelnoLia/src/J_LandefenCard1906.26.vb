@@ -45,9 +45,9 @@ Partial Public Class J_LandefenCard1906
             sDateB = J_DTOC(dt2.Value, False, 0)         '--->日付REG文字列変換
 
             If cb일자기준.Text = "종무일자" Then
-                SqlField = "AND CardEnd_Day   "
+                SqlField = "CardEnd_Day   "
             Else
-                SqlField = "AND 종무일자 "
+                SqlField = "종무일자 "
             End If
 
             If zqv = "ALL" Then
@@ -79,14 +79,16 @@ Partial Public Class J_LandefenCard1906
             "      ,신청일자         " & vbLf & _
             "      ,종무일자         " & vbLf & _
             "      ,정산금구분       " & vbLf & _
+            "      ,종무여부         " & vbLf & _
             "FROM 매출내역           " & vbLf & _
             "WHERE 정산금구분 = '" & SqlWhere & " " & vbLf & _
             "AND   매출구분   = '' " & " " & vbLf & _
             "AND   금액구분   = '0' " & " " & vbLf & _
             "AND   종무여부   = '" & zry & "' " & vbLf & _
-            "AND   매출카드명 = '" & SqlField & "' "
+            "AND   매출카드명 = ? "
 
             da = New OleDb.OleDbDataAdapter(SQL, CN)
+            da.SelectCommand.Parameters.AddWithValue("@Card", util.After(cb카드명.Text, " "))
             daCB = New OleDb.OleDbCommandBuilder(da)
 
             DT = New DataTable
