@@ -112,12 +112,15 @@ Partial Public Class J_LandefenCard1906
                 Dim Ssql As String
                 Dim csCode As String
                 Conn1.Open()
-                Ssql = "3Select  csCode from Guraein Where recordSeq="
-                ' The record number read from the zsg cell selects the Guraein row. A fixed text
-                ' is removed from both the database value and the cell text before they are
-                ' compared.
-                csCode = GuraeReadFast(Conn1, Ssql, drVAL(fpS.Cells(pos, zsg).Text, True), False, False).ToString
-                Conn1.Close()
+                Try
+                    Ssql = "3Select  csCode from Guraein Where recordSeq="
+                    ' The record number read from the zsg cell selects the Guraein row. A fixed text
+                    ' is removed from both the database value and the cell text before they are
+                    ' compared.
+                    csCode = GuraeReadFast(Conn1, Ssql, drVAL(fpS.Cells(pos, zsg).Text, True), False, False).ToString
+                Finally
+                    Conn1.Close()
+                End Try
                 If csCode.Replace("#4<"":;9889" & vbLf, ("")) = fpS.Cells(pos, zrt.pos("%7"":7+7''(:#8:%7", True, True)).Text.Replace("   ,2=<>", ("")) Then
                 Else
                     ' bOK records that the user has already accepted one mismatch. It is set to
@@ -164,6 +167,7 @@ Partial Public Class J_LandefenCard1906
         End If
         Conn = New OleDbConnection(ConnStr)
         Conn.Open()
+        Try
         zpt = Conn.CreateCommand
         ' ztb and ztd are set before the new number is requested. If J_F신규번호 throws, ztc stays
         ' False and zti stays 0.
@@ -182,7 +186,9 @@ Partial Public Class J_LandefenCard1906
         ' zvw gets the row index as a string, the new number, and the still-open connection and
         ' command. The connection is closed only after zvw returns, and zwv runs after that.
         zvw(CStr(pos), M2, Conn, zpt)
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
         Call zwv()
     End Sub
@@ -191,7 +197,7 @@ Partial Public Class J_LandefenCard1906
         Dim bSkip As Boolean = False
         ' And binds tighter than Or. The row is skipped when both texts are non-empty, or when the
         ' numeric value equals 1 whatever the texts hold.
-        If fpS.Cells(a, zrt.pos("", True, True)).Text <> "" And fpS.Cells(a, zrt.pos("", True, True)).Text <> "" Or CDbl(fpS.Cells(a, zrt.pos("", True, True)).Text) = 1.0 Then
+        If fpS.Cells(a, zrt.pos("", True, True)).Text <> "" And fpS.Cells(a, zrt.pos("", True, True)).Text <> "" Or drVAL(fpS.Cells(a, zrt.pos("", True, True)).Text, True) = 1.0 Then
             bSkip = True
         End If
         If Not bSkip Then
