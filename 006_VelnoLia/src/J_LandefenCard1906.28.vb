@@ -68,7 +68,12 @@ Partial Public Class J_LandefenCard1906
         accDa2 = New OleDbCommandBuilder(accDa1)
 
         accDt = New DataTable
-        accDa1.Fill(accDt)
+        Try
+            accDa1.Fill(accDt)
+        Catch
+            accCon.Close()
+            Throw
+        End Try
 
         ' Only the first matching row is changed, even if several rows match.
         If accDt.Rows.Count > 0 Then            '같은날에 저장된 데이터가 있을때, 저장된 거래처 권한을 가져온다.(해제할때는 이전 권한으로)
@@ -94,18 +99,20 @@ Partial Public Class J_LandefenCard1906
                     ' and the grid's 조사자 cell is blanked to match.
                     .Item("jcode") = 0
                     .Item("Jname") = ""
-                    fpS.Cells(행, zrt.pos("조사자", True, True)).Text = ""
 
                     취소일자 = ""
 
                     Try
-                        ' If the update fails, the sub returns before the reason text, zvx and the
-                        ' recolouring run, so the grid keeps its old state apart from the blanked
-                        ' 조사자 cell.
+                        ' If the update fails, the sub returns before the 조사자 cell, the reason
+                        ' text, zvx and the recolouring change, so the grid keeps its old state.
                         accDa1.Update(accDt)
                     Catch ex As Exception
+                        accCon.Close()
+                        System.Windows.Forms.MessageBox.Show(ex.Message)
                         Exit Sub
                     End Try
+
+                    fpS.Cells(행, zrt.pos("조사자", True, True)).Text = ""
 
                     If rb여신.Checked = True Then
                         fpS.Cells(행, zrt.pos("거래상태사유", True, True)).Text = "2.기업폐업"
@@ -281,7 +288,7 @@ Partial Public Class J_LandefenCard1906
         Dim accCon As OleDbConnection
         Dim accDt As DataTable
 
-        Dim 들어온값 As Integer, 일자 As String
+        Dim 들어온값 As String, 일자 As String
 
         Dim f사원고정 As String = ""
         If config.x사원고정 <> 0 Then
