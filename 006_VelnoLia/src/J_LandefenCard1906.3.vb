@@ -274,12 +274,12 @@ Partial Public Class J_LandefenCard1906
 
         exeName = "KTPCBiz.exe"
 
-        If IO.File.Exists(exeName) = False Then
+        If IO.File.Exists(zrw & "\" & exeName) = False Then
             MsgBox("전표입력 프로그램 파일이 없습니다." & Chr(13) & "본사로 문의해주세요 (02-000-0000)", MsgBoxStyle.Critical, "에러")
             Exit Sub
         Else
             If bExistsApplication Then
-                IO.File.Copy(zrw & exeName, zrw & "\업데이트\" & exeName, True)
+                IO.File.Copy(zrw & "\" & exeName, zrw & "\업데이트\" & exeName, True)
             End If
         End If
 
