@@ -285,7 +285,7 @@ Partial Public Class J_LandefenCard1906
 
         Dim str업데이트파일 As String = "JDATANET0430.exe"
 
-        If Not File.Exists(str업데이트파일) Then
+        If Not File.Exists(zrw & "\" & str업데이트파일) Then
 
             MsgBox("업데이트 실행파일에서 오류 발생" & vbCrLf & "다시 실행 하시기 바랍니다.", MsgBoxStyle.Critical, "초대전!")
             Exit Sub
