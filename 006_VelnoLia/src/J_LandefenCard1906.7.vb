@@ -58,7 +58,7 @@ Partial Public Class J_LandefenCard1906
             Exit Sub
         End If
 
-        사업자별집계_저장(mSaupjaId, mBizNo, "STR_MED_050", "기본리턴", Me.lb여신아이디.Text, "STRSQLCODE", drVAL(ds.Tables(2).Rows.Count, True))
+        사업자별집계_저장(mSaupjaId, mBizNo, "STR_MED_050", "기본리턴", Me.lb여신아이디.Text, "STRSQLCODE", drVAL(If(ds.Tables.Contains("STR_MED_051"), ds.Tables(2).Rows.Count, 0), True))
 
         '성공
         Dim ir As Integer = Me.JProgressBar.Value / Me.JProgressBar.Maximum * 100
@@ -92,6 +92,8 @@ Partial Public Class J_LandefenCard1906
         Dim tInt As Integer = 1
         Dim lStr_DAT_EX As String() = {""}
         Dim lInt_DAT_EX As Integer() = {0}
+
+        Try
 
         If ds.Tables.Contains("STR_MED_051") = True Then
 
@@ -259,6 +261,9 @@ Partial Public Class J_LandefenCard1906
         Else
             isErrorExist = True
         End If
+        Finally
+            conn.Close()
+        End Try
 
         ' Every *.xml file directly in landefenFolderPath is removed, not only resultFilePath;
         ' subfolders are left untouched.
