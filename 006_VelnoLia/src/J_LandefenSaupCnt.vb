@@ -181,8 +181,8 @@ Public Class J_LandefenSaupCnt
             ' One extra row is added for the totals line. With no result rows, no totals row is
             ' added and fp2 stays empty.
             fp2_Sheet1.RowCount = oDS.Rows.Count + 1 '하단의 합계를위해 한줄을더 생성시킴.
-            ' This freezes the first row of fp2, not the totals row at the bottom.
-            fp2_Sheet1.FrozenRowCount = 1   ''첫번째 열 고정!! (합계부분)
+            ' This freezes the totals row at the bottom of fp2.
+            fp2_Sheet1.FrozenTrailingRowCount = 1   ''첫번째 열 고정!! (합계부분)
         Else
             fp2_Sheet1.RowCount = oDS.Rows.Count
         End If
@@ -202,7 +202,7 @@ Public Class J_LandefenSaupCnt
                     ' RowCount minus one is the number of data rows, so 5 result rows give
                     ' RowCount 6 and a totals row at index 5 that shows 5.
                     fp2_Sheet1.Cells(ix + 1, fp하단.pos("", True, True)).Value = "" + util.drVAL(CType(fp2_Sheet1.RowCount - 1, String), True).ToString
-                    fp2_Sheet1.AddColumnHeaderSpanCell(ix + 1, fp하단.pos("", True, True), 1, fp2_Sheet1.ColumnCount)
+                    fp2_Sheet1.AddSpanCell(ix + 1, fp하단.pos("", True, True), 1, fp2_Sheet1.ColumnCount - fp하단.pos("", True, True))
 
                     ' The totals row gets fp셀색2 in every column. fp2_EnterCell compares against
                     ' this colour to skip the row.

@@ -266,6 +266,8 @@ Namespace FarPoint.Win.Spread
         Public Property Visible As Boolean = True
         Public Property FrozenColumnCount As Integer
         Public Property FrozenRowCount As Integer
+        ' kept for the sheet; the stand-in view pins no rows at its bottom
+        Public Property FrozenTrailingRowCount As Integer
         Public Property SelectionPolicy As Model.SelectionPolicy = Model.SelectionPolicy.MultiRange
         Public Property SelectionUnit As Model.SelectionUnit
         Public Property SelectionBackColor As Color = Color.Empty
