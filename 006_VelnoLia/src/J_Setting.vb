@@ -49,7 +49,7 @@ Public Class J_Setting
                 dt가수금.Value = New Date(CInt(drVAL(msetting_A검색일자.Substring(0, 4), True)), CInt(drVAL(msetting_A검색일자.Substring(4, 2), True)), CInt(drVAL(msetting_A검색일자.Substring(6, 2), True)))
             End If
         Catch ex As Exception
-            Me.dt가수금.Value = mcprofileDefault
+            Me.dt가수금.Value = Date.Today
         End Try
         '------------------------------------------------------------------------
         ' config파일로부터 '일괄검색값기억설정값' setting 프로필 읽어들여오기
@@ -64,7 +64,7 @@ Public Class J_Setting
         Catch ex As Exception
             larr = drSPLIT(mcprofileDefault2, "|", 5, 1000)
         End Try
-        If msetting_A검색항목Checked = "Y" Then
+        If Convert.ToInt32(larr(0)) <> 0 AndAlso Convert.ToInt32(larr(1)) <> 0 AndAlso Convert.ToInt32(larr(2)) <> 0 AndAlso Convert.ToInt32(larr(3)) <> 0 AndAlso (NullToNum(larr(4)) <> 0 OrElse larr(4) = "Y") Then
             Me.btn전체선택.Text = "전체취소"
         End If
 
@@ -94,7 +94,7 @@ Public Class J_Setting
             Me.chk계정_기억.Checked = True
         End If
 
-        If NullToNum(larr(4)) = 0 Then
+        If NullToNum(larr(4)) = 0 AndAlso larr(4) <> "Y" Then
             Me.chk적요.Checked = False
         Else
             Me.chk적요.Checked = True
