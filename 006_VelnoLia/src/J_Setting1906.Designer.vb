@@ -189,7 +189,7 @@ Partial Class J_Setting1906
         '
         Me.cb당일기준.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cb당일기준.FormattingEnabled = True
-        Me.cb당일기준.Items.AddRange(New Object() {"당월", "어제", "금주", "이달", "올해", "전체"})
+        Me.cb당일기준.Items.AddRange(New Object() {"당일", "어제", "금주", "이달", "올해", "전체"})
         Me.cb당일기준.Location = New System.Drawing.Point(104, 123)
         Me.cb당일기준.Name = "cb당일기준"
         Me.cb당일기준.Size = New System.Drawing.Size(76, 23)
