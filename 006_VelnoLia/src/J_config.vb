@@ -11,10 +11,11 @@ Module J_config
         Dim cn As New OleDb.OleDbConnection(ConnStr), cmd As OleDb.OleDbCommand
         Dim LogTime As String, currentTime As DateTime
         cn.Open()
+        Try
         cmd = cn.CreateCommand
 
         currentTime = System.DateTime.Now
-        LogTime = currentTime.ToString("[yyyy/MM/dd hh:mm.u]")
+        LogTime = currentTime.ToString("[yyyy/MM/dd HH:mm.u]")
 
         If errmsg.Contains("SHDOC") Then errmsg = errmsg.Replace("SHDOC.1 Show", "")
 
@@ -45,6 +46,9 @@ Module J_config
             cmd.ExecuteNonQuery()
             cn.Close()
         End If
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
 
@@ -120,7 +124,7 @@ Module J_config
         processName = "xml_convert.exe"
         zipFilePath = "xml_convert.7z"
         zipFileCopyPath = XDIR + "\xml_convert\" + processName
-        aryProcess = Process.GetProcessesByName(processName)
+        aryProcess = Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(processName))
 
         For Each appProcess In aryProcess
             appProcess.Kill()
@@ -410,9 +414,9 @@ Module J_config
 
     Sub 사업자별집계_저장(ByVal get대표상호명 As String, ByVal get대표사업자번호 As String, ByVal get메뉴 As String _
                        , ByVal getbName As String, ByVal getaNumber As String, ByVal getWhichForm As String, Optional ByVal getDsCount As Integer = 0)
-        Dim drInsertDateString As String = DateTime.Now.ToString("yyyy-MM-dd hh:mm.ss")
+        Dim drInsertDateString As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm.ss")
+        Dim cn As OleDb.OleDbConnection = Nothing, cmd As OleDb.OleDbCommand
         Try
-            Dim cn As OleDb.OleDbConnection, cmd As OleDb.OleDbCommand
             cn = New OleDb.OleDbConnection(HostConnStr)
             cn.Open()
             cmd = cn.CreateCommand
@@ -432,6 +436,7 @@ Module J_config
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
 End Module
