@@ -183,7 +183,7 @@ Public Class J_guraeBank
         rows = fpS.ActiveRowIndex
         cols = fpS.ActiveColumnIndex
 
-        If Not (fpS.RowCount = 0) And rows > 0 Then
+        If Not (fpS.RowCount = 0) And rows >= 0 Then
             Dim conn As New OleDb.OleDbConnection(config.ConnStr)
             conn.Open()
             Dim cmd As OleDb.OleDbCommand = conn.CreateCommand()
