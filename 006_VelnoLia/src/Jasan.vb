@@ -95,6 +95,10 @@ Public Class Jasan
         End If
     End Sub
 
+    Private Sub Jasan_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If xTHREAD IsNot Nothing AndAlso xTHREAD.IsAlive Then xTHREAD.Abort()
+    End Sub
+
     ''' <summary>
     ''' Runs on the UI thread at the 300 ms interval set on Timer1, and only while Timer1aTICKaction
     ''' has enabled it.
@@ -176,11 +180,12 @@ Public Class Jasan
         cn.Open()
         If WOLGEMAGAM(cn, YYYYMM1, False) = False Then
             cn.Close()
+            Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
 
         cn.Close()
-        If MISUCHECK(getDefaultString(2289488), "", Nothing) = False Then Exit Sub
+        If MISUCHECK(getDefaultString(2289488), "", Nothing) = False Then Me.Cursor = Cursors.Arrow : Exit Sub
         ' The running state must be entered before the thread starts. Otherwise a fast worker
         ' could set xTHRED_END to True, which this call would then clear, and the preview would
         ' never appear.
@@ -192,6 +197,7 @@ Public Class Jasan
         ' From here on the UI thread only polls; all queries and sheet filling happen in
         ' xxDOTHREADACTION.
         xTHREAD = New System.Threading.Thread(AddressOf xxDOTHREADACTION)
+        xTHREAD.IsBackground = True
         xTHREAD.Start()
     End Sub
 
@@ -224,7 +230,7 @@ Public Class Jasan
             End If
             ' The scale for _value0: the stages below add one each, and HABGE_SUNIB also receives
             ' _value0.
-            Me.PBar1.Maximum = 12
+            Me.Invoke(New MethodInvoker(AddressOf xxSETPBARMAX))
 
             ' ##################  ############  시작
             _value0 = 0
@@ -238,6 +244,7 @@ Public Class Jasan
             Dim sql As String
 
             cn = New System.Data.OleDb.OleDbConnection(ConnStr)
+            Try
             cn.Open()
             ' #######################################################################################################
             Dim cnt1 As Decimal
@@ -289,8 +296,7 @@ Public Class Jasan
                 dko.Fill(dkt_월계_과목)
             Catch exp As Exception
                 cn.Close()
-                Me.Cursor = Cursors.Arrow
-                Timer1aTICKaction(False)
+                Me.Invoke(New MethodInvoker(AddressOf xxRESETUI))
                 MsgBox(exp.Message)
                 Exit Sub
             End Try
@@ -528,7 +534,24 @@ Public Class Jasan
             ' preview.
             xTHRED_END = True
 
+            Catch exAbort As System.Threading.ThreadAbortException
+            Catch exp As Exception
+                Me.Invoke(New MethodInvoker(AddressOf xxRESETUI))
+                MsgBox(exp.Message)
+            Finally
+                cn.Close()
+            End Try
+
         End With
+    End Sub
+
+    Private Sub xxSETPBARMAX()
+        Me.PBar1.Maximum = 12
+    End Sub
+
+    Private Sub xxRESETUI()
+        Me.Cursor = Cursors.Arrow
+        Timer1aTICKaction(False)
     End Sub
 
 End Class
