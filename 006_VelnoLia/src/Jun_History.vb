@@ -104,7 +104,7 @@ Public Class Jun_History
         If c삭제쿼리 <> "" Then c조건쿼리 = ProtectedStrings.Decode(2354052) + c삭제쿼리
         ' Doubling single quotes keeps text such as O'Neil inside the quoted literal.
         If tb검색문자열.Text.Trim <> "" Then c조건쿼리 = ProtectedStrings.Decode(2354066) + tb검색문자열.Text.Trim.Replace("'", "''") + ProtectedStrings.Decode(2354110)
-        If tb아이디.Text <> "" Then c조건쿼리 = c조건쿼리 + ProtectedStrings.Decode(2354118) + tb아이디.Text.Trim.Replace("'", "''") + ProtectedStrings.Decode(2354162)
+        If tb아이디.Text.Trim <> "" Then c조건쿼리 = c조건쿼리 + ProtectedStrings.Decode(2354118) + tb아이디.Text.Trim.Replace("'", "''") + ProtectedStrings.Decode(2354162)
 
         ' Checked kinds are joined with a separator only between items; for example, checking 전표수정
         ' and 환경변경 gives the first fragment, a separator, then the second. If no kind is checked,
@@ -159,11 +159,14 @@ Public Class Jun_History
             Rd = Cmd.ExecuteReader()
         Catch ex As Exception
             MsgBox(ex.Message)
+            conn.Close()
+            Return
         End Try
 
         Dim n행 As Integer
         ' The grid starts empty and grows by one row per record; n행 is the index of the row just
         ' added.
+        Try
         f.fpS.RowCount = 0
         Do While Rd.Read()
             f.fpS.RowCount = f.fpS.RowCount + 1
@@ -195,8 +198,10 @@ Public Class Jun_History
             f.fpS.Cells(n행, f.pos(ProtectedStrings.Decode(2359124), True)).Text = Util.NullToNum(Rd.Item(ProtectedStrings.Decode(2359138)))
             f.fpS.Cells(n행, f.pos(ProtectedStrings.Decode(2359152), True)).Text = Util.NullToStr(Rd.Item(ProtectedStrings.Decode(2359160)))
         Loop
-        Rd.Close()
-        conn.Close()
+        Finally
+            Rd.Close()
+            conn.Close()
+        End Try
         Me.Cursor = Cursors.Arrow
         ' With zero rows, a Util.SIGN notice is shown and the report window is never displayed.
         If f.fpS.RowCount = 0 Then
