@@ -194,13 +194,13 @@ Public Class JunpoInput
       Else
          fpS.ActiveSkin = util_Farpoint.YellowSkin
       End If
-      ' Labels the first ten row headers 1 to 10 on both sheets, and asks each label to span two
-      ' rows.
+      ' Labels the first ten pairs of row headers 1 to 10 on both sheets, and asks each label to
+      ' span its two rows.
       For i = 0 To 9
-         fpS.RowHeader.Cells(i, 0).Text = CStr(i + 1)
-         fpS.AddRowHeaderSpanCell(i, 0, 2, 1)
-         Fps2.RowHeader.Cells(i, 0).Text = CStr(i + 1)
-         Fps2.AddRowHeaderSpanCell(i, 0, 2, 1)
+         fpS.RowHeader.Cells(i * 2, 0).Text = CStr(i + 1)
+         fpS.AddRowHeaderSpanCell(i * 2, 0, 2, 1)
+         Fps2.RowHeader.Cells(i * 2, 0).Text = CStr(i + 1)
+         Fps2.AddRowHeaderSpanCell(i * 2, 0, 2, 1)
       Next
    End Sub
 
@@ -238,7 +238,7 @@ Public Class JunpoInput
       iConf = util.drSTR(Me.Height, 4) & util.drSTR(Me.Width, 4) & util.drSTR(Me.Top, 5) & util.drSTR(Me.Left, 5)
       ' Writes only when the layout differs from the string read at load, so closing without
       ' moving or resizing the form writes nothing.
-      If iConf <> mConf Then util.cfg(conf, iConf)
+      If iConf <> mConf Then util.cfg(mConfFile, iConf)
       Cursor = Cursors.Arrow
       Return True
    End Function
