@@ -243,14 +243,14 @@ Partial Public Class C카드단말기
 
                 Dim str세액 As Decimal = 부가세
                 '[V.A.T별도과세]
-                Dim 면세금액Tmp As Decimal
-                ' With cfgPOSVAT = 1, the tax is split out of 면세TotalAmt as if it included 10%:
+                Dim 과세금액Tmp As Decimal
+                ' With cfgPOSVAT = 1, the tax is split out of 과세TotalAmt as if it included 10%:
                 ' 11000 becomes 10000 with a tax of 1000. The sum 10000 + 1000 then still matches
                 ' the original 11000 in the grand total.
                 If config.cfgPOSVAT = 1 Then
-                    면세금액Tmp = util.ROUND(CDbl(면세TotalAmt) / 1.1, 0)
-                    str세액 = 면세TotalAmt - 면세금액Tmp
-                    면세TotalAmt = 면세금액Tmp
+                    과세금액Tmp = util.ROUND(CDbl(과세TotalAmt) / 1.1, 0)
+                    str세액 = 과세TotalAmt - 과세금액Tmp
+                    과세TotalAmt = 과세금액Tmp
                     tmp = en("PT08.089") & util.TRA(면세TotalAmt, config.xxPICGUM, en("PT08.215"), -1, -1) & en("PT08.090")
                     strbufTmp.Add(tmp)
                     tmp = en("PT08.091") & util.TRA(과세TotalAmt, config.xxPICGUM, en("PT08.216"), -1, -1) & en("PT08.090")
