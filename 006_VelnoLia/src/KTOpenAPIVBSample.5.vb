@@ -184,7 +184,13 @@ Partial Public Class KTOpenAPIVBSample
 
 
         Dim agt As Object
-        agt = AxKTPCBizX1.GetCallListEx(comboCallType.SelectedIndex + 1, Convert.ToInt32(textCallIndex.Text), Convert.ToInt32(textCallCount.Text))
+        Dim iCallIndex As Integer
+        Dim iCallCount As Integer
+        If Not Integer.TryParse(textCallIndex.Text, iCallIndex) OrElse Not Integer.TryParse(textCallCount.Text, iCallCount) Then
+            MessageBox.Show("시작번호와 개수는 숫자로 입력하세요")
+            Return
+        End If
+        agt = AxKTPCBizX1.GetCallListEx(comboCallType.SelectedIndex + 1, iCallIndex, iCallCount)
         If (agt Is Nothing) Then
             MessageBox.Show("통화 내역이 없습니다")
             Return
@@ -580,7 +586,13 @@ Partial Public Class KTOpenAPIVBSample
 
 
         Dim agt As Object
-        agt = AxKTPCBizX1.GetSmsListEx(comboSmsType.SelectedIndex + 1, Convert.ToInt32(textSmsIndex.Text), Convert.ToInt32(textSmsCount.Text))
+        Dim iSmsIndex As Integer
+        Dim iSmsCount As Integer
+        If Not Integer.TryParse(textSmsIndex.Text, iSmsIndex) OrElse Not Integer.TryParse(textSmsCount.Text, iSmsCount) Then
+            MessageBox.Show("시작번호와 개수는 숫자로 입력하세요")
+            Return
+        End If
+        agt = AxKTPCBizX1.GetSmsListEx(comboSmsType.SelectedIndex + 1, iSmsIndex, iSmsCount)
         If (agt Is Nothing) Then
             MessageBox.Show("조건에 해당하는 문자 내역이 없습니다")
             Return
