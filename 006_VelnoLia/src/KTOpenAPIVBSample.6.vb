@@ -368,7 +368,7 @@ Partial Public Class KTOpenAPIVBSample
 
         Dim szData As String = "CALL MEMO "
 
-        szData = "수신자 : "
+        szData += "수신자 : "
 
         Select Case e.nMode
             Case 0
