@@ -378,7 +378,7 @@ Partial Friend Class KTPhone_Sample
         ' 개수, 통보일시, 전화번호, 전화명, ??
         '  => 리스트(), 오프라인, 연결시도 표시
 
-        AddUserMsg("다자통화.멤버퇴장.개수=" & sCnt & "  통보일시=" & sCallDatetime & "  전화번호=" & sTelNo & "  전화명=" & sTelNm & "  텔费爾=" & nTelPlus)
+        AddUserMsg("오프라인통화기록.개수=" & sCnt & "  통보일시=" & sCallDatetime & "  전화번호=" & sTelNo & "  전화명=" & sTelNm & "  텔费爾=" & nTelPlus)
 
     End Sub
     ''' <summary>
