@@ -269,6 +269,7 @@ Public Class LOCAL
         file = 변환(0) : Sort = 변환(1) : FIL = 변환(2)
         frm.SubTitle = New String() {Me.ITEMNAME1 & " " & Me.ITEMNAME2, YEAR4(Me.DATE1) & " - " & YEAR4(Me.DATE2), P정렬범위(FIL, Me.tb거래처시작범위.Text, Me.tb거래처끝범위.Text, True, False)}
         ConnA = New OleDb.OleDbConnection(config.ConnStr)
+        Try
         ConnA.Open()
         Dim 변환문자 As String = "SELECT * FROM " + file + " order by " + Sort
         Dim adapter As New OleDb.OleDbDataAdapter(변환문자, ConnA)
@@ -308,8 +309,7 @@ Public Class LOCAL
                 adapter.Fill(dt)
             Catch ex As Exception
                 ConnA.Close()
-                Me.Cursor = System.Windows.Forms.Cursors.Arrow
-                초기화작업(False)
+                Me.Invoke(New MethodInvoker(AddressOf 작업중단화면))
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
@@ -340,8 +340,7 @@ Public Class LOCAL
         ' An empty customer list ends the run with a message instead of a sheet.
         If frm.fpS.RowCount = 0 Then
             ConnA.Close()
-            Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            초기화작업(False)
+            Me.Invoke(New MethodInvoker(AddressOf 작업중단화면))
             SIGN("그 기간 동안의 자료가 없습니다", 2, "", True, False, True)
             Exit Sub
         End If
@@ -473,6 +472,15 @@ XRAY:
             Next
         End If
         Me.작업종료여부 = True
+        Finally
+            ConnA.Close()
+        End Try
+    End Sub
+
+    ' 작업 중단시 화면 초기화 (UI 스레드에서 실행)
+    Private Sub 작업중단화면()
+        Me.Cursor = System.Windows.Forms.Cursors.Arrow
+        초기화작업(False)
     End Sub
 
     ''' <summary>
