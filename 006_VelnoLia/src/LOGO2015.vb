@@ -110,10 +110,10 @@ Public Class LOGO2015
             prs = Nothing
             Dim aps() As Process
 
-            aps = Process.GetProcessesByName(PJNAME)
+            aps = Process.GetProcessesByName(Path.GetFileNameWithoutExtension(PJNAME))
             Dim o1 As Process
             For Each o1 In aps
-                If o1.MainModule.FileName = xDIR & PJNAME Then
+                If Path.ChangeExtension(o1.MainModule.FileName, Nothing) = xDIR & Path.GetFileNameWithoutExtension(PJNAME) Then
                     If Process.GetCurrentProcess.Id <> o1.Id Then
                         o1.WaitForExit(3000)
                     End If
@@ -122,10 +122,10 @@ Public Class LOGO2015
             Next
 
             Dim n실행횟수 As Integer
-            aps = Process.GetProcessesByName(PJNAME)
+            aps = Process.GetProcessesByName(Path.GetFileNameWithoutExtension(PJNAME))
             Dim o2 As Process
             For Each o2 In aps
-                If o2.MainModule.FileName = xDIR & PJNAME Then
+                If Path.ChangeExtension(o2.MainModule.FileName, Nothing) = xDIR & Path.GetFileNameWithoutExtension(PJNAME) Then
                     n실행횟수 += 1
                 End If
             Next
@@ -253,8 +253,10 @@ Public Class LOGO2015
 
         If IsNetworkConnected() Then
             Try
-                web.ScriptErrorsSuppressed = True
-                web.Navigate("http://www.vendor.example/pds/stsunoated/promotion.aspx")
+                Me.Invoke(New MethodInvoker(Sub()
+                                                web.ScriptErrorsSuppressed = True
+                                                web.Navigate("http://www.vendor.example/pds/stsunoated/promotion.aspx")
+                                            End Sub))
             Catch ex As System.Exception
             End Try
         End If
@@ -263,7 +265,7 @@ Public Class LOGO2015
         dlgStart.dlg로고2015 = Me
         dlgStart.Start()
         dlgStart.StatProgress("로고 설정중", 7)
-        F체크퇴근()
+        Me.Invoke(New MethodInvoker(AddressOf F체크퇴근))
         dlgStart.StatProgress("로고 설치중", 8)
         Initial.PUBARRAY()
 
@@ -273,9 +275,11 @@ Public Class LOGO2015
             dlgStart.ThreadMainStart()
         End If
 
-        web.Visible = True
-        bt강제종료.Visible = False
-        PBar1.Visible = False
+        Me.Invoke(New MethodInvoker(Sub()
+                                        web.Visible = True
+                                        bt강제종료.Visible = False
+                                        PBar1.Visible = False
+                                    End Sub))
         isFORM닫기_호출 = True
     End Sub
     Private Sub 로딩완료()
@@ -379,7 +383,7 @@ Public Class LOGO2015
                 REM STARTUP FORM
 
                 If dt.DefaultView.Count = 1 Then
-                    dt.DefaultView.RowFilter = "LOGOUT IS NULL"
+                    dt.DefaultView.RowFilter = "LOGOUT IS NOT NULL"
                     tb아이디.Text = "0000"
                     tb아이디.Enabled = False
                     ck아이디저장.Visible = False
@@ -616,7 +620,7 @@ Public Class LOGO2015
     Public Function F확인() As String
         Dim cmd As OleDbCommand
         Dim strSQL As String
-        Dim rec As OleDbDataReader
+        Dim rec As OleDbDataReader = Nothing
 
         Dim connSMART As OleDbConnection = New OleDbConnection(SMARTconnStr)
 
@@ -633,6 +637,7 @@ Public Class LOGO2015
 
 
         Dim conn As OleDbConnection = New OleDbConnection(ConnStr)
+        Try
         conn.Open()
         cmd = conn.CreateCommand
 
@@ -736,6 +741,11 @@ Public Class LOGO2015
             End If
 
         End If
+        Catch
+            If rec IsNot Nothing Then rec.Close()
+            conn.Close()
+            Throw
+        End Try
 
         Dim dt_Jigwon As New DataTable
 
@@ -864,7 +874,7 @@ JIGWON점검:
         Dim cmd As OleDbCommand
         Dim strSQL As String
         Dim conn As OleDbConnection = New OleDbConnection(SMARTconnStr)
-        Dim rec As OleDbDataReader
+        Dim rec As OleDbDataReader = Nothing
 
         tbWEBID.Text = tbWEBID.Text.ToUpper
 
@@ -923,6 +933,9 @@ JIGWON점검:
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            If rec IsNot Nothing Then rec.Close()
+            conn.Close()
         End Try
 
         Return True
