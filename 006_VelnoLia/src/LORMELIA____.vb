@@ -55,12 +55,12 @@ Partial Public Class ValraTraCredit
         ' 4000, so an entry that straddles the two columns becomes whole again here.
         Dim s As String = NullToStr(dr("기타사항1")) + NullToStr(dr("기타사항2"))
         ' Each saved entry ends with "))", so the split gives one piece per entry plus an empty
-        ' trailing piece, which the "(" test leaves out.
+        ' trailing piece, which the length test leaves out.
         Dim sa() As String = Split(s, "))")
         Dim i As Integer
         For i = 0 To sa.Length - 1
             If sa(i) Is Nothing Then Continue For
-            If drLEFT(sa(i), 1) = "(" Then
+            If sa(i).Length > 0 Then
                 Dim ss As String() = drSPLIT(sa(i), "=", 2, 1000)
                 dict일반항목.Add(ss(0))
                 dict일반항목값.Add(ss(1))
@@ -434,6 +434,8 @@ Public Class cl체인모터한페이지인쇄
                 ' folder does not exist.
                 map.Save("C:\메일전송\" + STRZERO(PAGE, 3) + ".png", System.Drawing.Imaging.ImageFormat.Png)
             End If
+            gm.Dispose()
+            map.Dispose()
         End If
 
         ' Printing stops at TotalPage or PageEnd, whichever comes first, and PAGE is reset to 0 so
