@@ -133,6 +133,7 @@ Public Class ListBarCode
 
         Dim i, j, k As Integer
         Dim n시작 As Integer = n시작위치
+        alPageStart.Clear()
 
         ' Fills slots page by page to record where each page starts. With 10 slots, start slot 3
         ' and 20 rows, the pages are {0,3} for rows 0–6, {7,0} for rows 7–16 and {17,0} for rows
