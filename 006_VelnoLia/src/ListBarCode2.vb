@@ -131,7 +131,8 @@ Public Class ListBarCode2
 
         Dim rect As System.Drawing.RectangleF
 #Disable Warning BC42105, BC42105 ' 함숫값이 사용되는 모든 경로에서 값을 반환하지는 않습니다.
-        aPrintFont = New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
+        Dim fontPage As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
+        aPrintFont = fontPage
         Dim sValue As String
         nPosX = CInt(e.PageBounds.X)
         nPosX = CInt(nPosX + Fp전체여백.Sheets(0).Columns(0).Width)
@@ -214,6 +215,7 @@ Public Class ListBarCode2
             Next
             Fp바코드.OwnerPrintDraw(e.Graphics, prtArea, 0, 1)
             바코드셀복구()
+            fontPage.Dispose()
         Else
             For iRow = 0 To p세로갯수 - 1
                 For iCol = 0 To p가로갯수 - 1
@@ -253,7 +255,7 @@ Public Class ListBarCode2
 
                     aPrintFont = Fp바코드.Sheets(0).Cells(iRow, iCol).Font
 
-                    If aPrintFont Is Nothing Then aPrintFont = New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
+                    If aPrintFont Is Nothing Then aPrintFont = fontPage
 
                     Fp바코드.Sheets(0).Cells(iRow, iCol).CellType = util_Farpoint.TxtCellWordwrap
                     Fp로트양식1.Sheets(0).Cells(iRow, iCol).CellType = util_Farpoint.TxtCellWordwrap
@@ -343,13 +345,14 @@ Public Class ListBarCode2
                                         End If
                                         Fp로트양식1.Sheets(0).Cells(iRow, iCol).Text = Fp바코드.Sheets(0).Cells(iRow, iCol).Text
                                     Case Else
-                                        If util.drLEFT(sCode1, 7) = "바코드39-" Or util.drLEFT(sCode1, 7) = "Code39-" Then
+                                        If util.drLEFT(sCode1, 7) = "바코드39-" Or util.drLEFT(sCode1, 7) = "Code39-" Or util.drLEFT(sCode1, 3) = "그림-" Then
                                             sCode2 = util.SUBS(sCode1, 8, 10000000)
                                             Select Case util.drLEFT(sCode1, 7)
-                                                Case "바코드39-"
+                                                Case "바코드39-", "Code39-"
                                                     Fp바코드.Sheets(0).Cells(iRow, iCol).Text = sCode2
                                                     Fp로트양식1.Sheets(0).Cells(iRow, iCol).Text = Fp바코드.Sheets(0).Cells(iRow, iCol).Text
-                                                Case "그림-"
+                                                Case Else '그림-
+                                                    sCode2 = util.SUBS(sCode1, 4, 10000000)
                                                     Try
                                                         Dim fileImage As New PictureBox
                                                         fileImage.ImageLocation = sCode2
@@ -396,6 +399,7 @@ Public Class ListBarCode2
             End If
 
             바코드셀복구()
+            fontPage.Dispose()
 
             nCurRow += 1
 
