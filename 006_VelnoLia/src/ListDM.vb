@@ -76,6 +76,7 @@ Public Class ListDM : Inherits PrintDocument
         End If
 		Dim x, xRow As Integer
 		Dim n As Integer = n시작위치
+		alPageStart.Clear()
         With Me
             ' The first pass starts at n시작위치 and later passes start at 0, and each pass records
             ' its first row and position; with 10 positions, a start of 4 and 15 rows, this gives
@@ -175,11 +176,15 @@ Public Class ListDM : Inherits PrintDocument
                                                 ' The image is loaded again from the configured path
                                                 ' for each label, and if loading fails a message
                                                 ' shows the path.
-                                                Dim pc As New PictureBox : pc.ImageLocation = cfgRead("????", "", "") : pc.Load()
-                                                e.Graphics.DrawImage(pc.Image, r)
+                                                Using pc As New PictureBox
+                                                    pc.ImageLocation = cfgRead("????", "", "") : pc.Load()
+                                                    Using img As Image = pc.Image
+                                                        e.Graphics.DrawImage(img, r)
+                                                    End Using
+                                                End Using
                                             Catch exImage As Exception
                                                 MsgBox(exImage.Message, MsgBoxStyle.Critical, "????? ???? ??: " & cfgRead("????", "", ""))
-                                                e.HasMorePages = False
+                                                config.Page = 0 : e.HasMorePages = False : Exit Sub
                                             End Try
                                         Case Else
                                             e.Graphics.DrawString(sam, Font기본, Brushes.Black, r)
