@@ -308,11 +308,10 @@ Public Class ListDoc
                 End If
             Next i
 
-            ' Rebuilds the width from the columns before the cut, adding each Width whether
-            ' the column is Visible or not.
+            ' Rebuilds the width from the visible columns before the cut.
             nColSHRINK = 0
             For i = 0 To vSHRINKCOUNT - 1
-                nColSHRINK = nColSHRINK + spLIST.Sheets(0).Columns(i).Width
+                If spLIST.Sheets(0).Columns(i).Visible Then nColSHRINK = nColSHRINK + spLIST.Sheets(0).Columns(i).Width
             Next
         End If
         '---------------------------------------------------------------
@@ -551,9 +550,10 @@ Public Class ListDoc
                         p윈폼 = New Rectangle(x, y, w1, h1)
 
                         If File.Exists(config.XDIR & str좌표(4).Trim) Then
-                            Dim img2 As Image = Image.FromFile(config.XDIR & str좌표(4).Trim)
-                            e.Graphics.DrawImage(img2, p윈폼)
-                            g.DrawImage(img2, p윈폼)
+                            Using img2 As Image = Image.FromFile(config.XDIR & str좌표(4).Trim)
+                                e.Graphics.DrawImage(img2, p윈폼)
+                                g.DrawImage(img2, p윈폼)
+                            End Using
                         End If
                     Catch ex As Exception
                     End Try
@@ -567,6 +567,8 @@ Public Class ListDoc
             ElseIf is문자발송 Then
                 img.Save("mms" & util.STRZERO(config.Page, 3) & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
+            g.Dispose()
+            img.Dispose()
 
         End If
 
@@ -728,9 +730,10 @@ Public Class ListDoc
                         p윈폼 = New Rectangle(x, y, w1, h1)
 
                         If System.IO.File.Exists(config.XDIR & str좌표(4).Trim) Then
-                            Dim img2 As Image = Image.FromFile(config.XDIR & str좌표(4).Trim)
-                            ev.Graphics.DrawImage(img2, p윈폼)
-                            g.DrawImage(img2, p윈폼)
+                            Using img2 As Image = Image.FromFile(config.XDIR & str좌표(4).Trim)
+                                ev.Graphics.DrawImage(img2, p윈폼)
+                                g.DrawImage(img2, p윈폼)
+                            End Using
                         End If
 
                     Catch ex As Exception
@@ -744,6 +747,8 @@ Public Class ListDoc
             ElseIf is문자발송 Then
                 img.Save("mms" & util.STRZERO(config.Page, 3) & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
+            g.Dispose()
+            img.Dispose()
         End If
         ' Stops after the last sheet or at PageEnd and resets the counter for the next job.
         If config.Page >= config.TotalPage Or config.Page >= config.PageEnd Then
@@ -946,6 +951,8 @@ Public Class ListDoc
                 img1.Save("mms" & util.STRZERO(config.Page, 3) & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
 
             End If
+            g1.Dispose()
+            img1.Dispose()
 
         End If
 
@@ -1026,7 +1033,8 @@ Public Class ListDoc
             ' Here cfgPR_CENTER moves the list, title and subtitles together, but only while
             ' the moved list left stays positive.
             nTitleX = (e.PageBounds.Width - util.prtLEN(Title) * 10.3) / 2
-            If nLeft + config.cfgPR_CENTER > 0 Then
+            Dim is중앙이동 As Boolean = nLeft + config.cfgPR_CENTER > 0
+            If is중앙이동 Then
                 nLeft = nLeft + config.cfgPR_CENTER
                 nTitleX = nTitleX + config.cfgPR_CENTER
             End If
@@ -1039,7 +1047,7 @@ Public Class ListDoc
                     nSUbTitleX(i) = (e.PageBounds.Width - util.prtLEN(SubTitle(i)) * divRay3) / 2
 
                 End If
-                If nLeft + config.cfgPR_CENTER > 0 Then
+                If is중앙이동 Then
                     nSUbTitleX(i) = nSUbTitleX(i) + config.cfgPR_CENTER
                 End If
             Next
@@ -1131,12 +1139,16 @@ Public Class ListDoc
                 End If
             Next
             ' The printer caption uses spLIST.Font while the bitmap uses fntSAngja; the print
-            ' time is drawn here whatever is인쇄일시표시 says.
+            ' time is drawn only when is인쇄일시표시 is set.
             e.Graphics.DrawString(str쇠제목, spLIST.Font, Brushes.Black, CSng(nLeft), nY목록 - nCharV * 1)
-            e.Graphics.DrawString(str폴더, fntSAngja, Brushes.Black, nAry, nY목록 - nCharV * 1)
+            If is인쇄일시표시 Then
+                e.Graphics.DrawString(str폴더, fntSAngja, Brushes.Black, nAry, nY목록 - nCharV * 1)
+            End If
 
             g2.DrawString(str쇠제목, fntSAngja, Brushes.Black, CSng(nLeft), nY목록 - nCharV * 1)
-            g2.DrawString(str폴더, fntSAngja, Brushes.Black, nAry, nY목록 - nCharV * 1)
+            If is인쇄일시표시 Then
+                g2.DrawString(str폴더, fntSAngja, Brushes.Black, nAry, nY목록 - nCharV * 1)
+            End If
 
             ' Draws page config.Page of sheet 0.
             spLIST.OwnerPrintDraw(e.Graphics, p목록, 0, config.Page)
@@ -1161,9 +1173,10 @@ Public Class ListDoc
                         p그림 = New Rectangle(x, y, w1, h1)
 
                         If File.Exists(config.XDIR & str좌표(4).Trim) Then
-                            Dim img2 As Image = Image.FromFile(config.XDIR & str좌표(4).Trim)
-                            e.Graphics.DrawImage(img2, p그림)
-                            g2.DrawImage(img2, p그림)
+                            Using img2 As Image = Image.FromFile(config.XDIR & str좌표(4).Trim)
+                                e.Graphics.DrawImage(img2, p그림)
+                                g2.DrawImage(img2, p그림)
+                            End Using
 
                         End If
                     Catch ex As Exception
