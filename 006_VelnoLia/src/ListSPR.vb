@@ -90,9 +90,10 @@ Public Class ListSPR : Inherits PrintDocument
         MyBase.OnPrintPage(e)
         Dim top As Integer = e.PageBounds.Y + nTopAdd + nOutMargV
 
-        ' Config.Page is a shared counter that advances on every call, even for pages outside the
-        ' chosen range, so it always equals the data row number plus one.
+        ' Config.Page is a shared counter that advances on every call and skips ahead to PageStart,
+        ' so it always equals the data row number plus one.
         Config.Page += 1
+        If Config.Page < Config.PageStart Then Config.Page = Config.PageStart
 
         ' The copies start 15 units from the left edge, e.g. 15 * 7.4 = 111 pixels with a 10 pt
         ' font, leaving room for the vertical labels drawn at x = 0.
@@ -121,7 +122,7 @@ Public Class ListSPR : Inherits PrintDocument
         If Config.TotalPage = 0 Then Config.Page = 0 : e.HasMorePages = False : Exit Sub
 
 
-        ' Pages before PageStart are counted but nothing is drawn on them.
+        ' Pages before PageStart are skipped by the counter above.
         If Config.Page >= Config.PageStart And Config.Page <= Config.PageEnd Then
             ' DirectionVertical turns the two labels on their side in the left margin, one beside
             ' each copy.
@@ -138,7 +139,9 @@ Public Class ListSPR : Inherits PrintDocument
             Call PageUserDraw(kk)
             ' Must follow PageUserDraw: User_Draw picks its layout from nTax, which PageUserDraw
             ' sets from the current row.
+            Dim s과세구분 As String = shtTop.Cells(12, 17).Text
             Call User_Draw()
+            If nTax = 0 Then shtTop.Cells(12, 17).Text = s과세구분 : shtBottom.Cells(12, 17).Text = s과세구분
             ' Renders page 1 of sheet 0 of each spread into its rectangle; both rectangles share
             ' width W and height H.
             sprTop.OwnerPrintDraw(e.Graphics, rect, 0, 1)
@@ -261,7 +264,7 @@ Public Class ListSPR : Inherits PrintDocument
 
         For j As Integer = 1 To 11  '850,000,000
             shtTop.Cells(13, 6 + j - 1).Text = SUBS(aa1, j, 1)
-            If SUBS(aa1, j, 1) = "9" Then iTmp += 1
+            If SUBS(aa1, j, 1) = " " Then iTmp += 1
         Next
         ' On a receipt the tax cells are left as cleared, since their area is merged for the
         ' tax-type text.
