@@ -875,6 +875,8 @@ Friend Class ListSpaceGPR
                         RVAL = RVAL + "^" + util.prtRSPACE(s길이, nL)
                     Case "단가"
                         RVAL = RVAL + "#" + util.prtRSPACE(s단가, nL)
+                    Case "금액"
+                        RVAL = RVAL + "$" + util.prtRSPACE(s금액, nL)
                     Case Else
                         RVAL = RVAL + "?" + util.prtRSPACE("", nL)
                 End Select
