@@ -108,6 +108,8 @@ Friend Class ListSpace회계
 
         ' The clones copy the template as it is now, so a test print shows its current content in
         ' all three slots.
+        If Fp회계전표2 IsNot Nothing Then Fp회계전표2.Dispose()
+        If Fp회계전표3 IsNot Nothing Then Fp회계전표3.Dispose()
         Fp회계전표2 = New FarPoint.Win.Spread.FpSpread
         Fp회계전표3 = New FarPoint.Win.Spread.FpSpread
 
