@@ -54,11 +54,11 @@ Public Class LogInPc
         Me.FpItem.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
 
         Dim i As Integer
-        ' Runs after the Visible = False step above, so every column from 1 on, including 5 to 7,
-        ' ends up shown and sortable from its header.
+        ' Runs after the Visible = False step above; columns 5 to 7 stay hidden, and the other
+        ' columns from 1 on are shown and sortable from their header.
         For i = 1 To lstItem.ColumnCount - 1
-            Me.lstItem.SetColumnVisible(i, True)
-            lstItem.Columns(i).AllowAutoSort = True
+            Me.lstItem.SetColumnVisible(i, i < 5 Or i > 7)
+            lstItem.Columns(i).AllowAutoSort = (i < 5 Or i > 7)
         Next
         F읽기()
     End Sub
@@ -83,18 +83,20 @@ Public Class LogInPc
         sql = "select * from t_homebbs"
         da = New System.Data.OleDb.OleDbDataAdapter(sql, connRead)
         Dim dt1 As New DataTable
-        da.Fill(dt1)
+        Try
+            da.Fill(dt1)
 
-        ' Sorting the view by bc_phone makes DefaultView.Find below search the bc_phone column, so
-        ' a staff row counts as in the office when its sf_id equals some bc_phone in t_homebbs.
-        dt1.DefaultView.Sort = "bc_phone desc"
+            ' Sorting the view by bc_phone makes DefaultView.Find below search the bc_phone column, so
+            ' a staff row counts as in the office when its sf_id equals some bc_phone in t_homebbs.
+            dt1.DefaultView.Sort = "bc_phone desc"
 
-        sql = "select * from t_staff where sf_display = 9 order by sf_display desc, sf_delcase "
-        da = New System.Data.OleDb.OleDbDataAdapter(sql, connRead)
-        dt = New DataTable
-        da.Fill(dt)
-
-        connRead.Close()
+            sql = "select * from t_staff where sf_display = 9 order by sf_display desc, sf_delcase "
+            da = New System.Data.OleDb.OleDbDataAdapter(sql, connRead)
+            dt = New DataTable
+            da.Fill(dt)
+        Finally
+            connRead.Close()
+        End Try
 
         ' Emptying the sheet first drops old cell contents, including any "변경" marks in column 5,
         ' so a reload discards unsaved row flags.
@@ -189,38 +191,39 @@ Public Class LogInPc
         Dim strdata As String
 
         connPage.Open()
+        Try
+            Dim cmd As System.Data.OleDb.OleDbCommand = connPage.CreateCommand()
 
-        Dim cmd As System.Data.OleDb.OleDbCommand = connPage.CreateCommand()
+            Dim id, name, tel, ban As String
+            For i = 0 To lstItem.RowCount - 1
+                If lstItem.Cells(i, 5).Text = "변경" Then
+                    id = lstItem.Cells(i, 6).Text
+                    tel = lstItem.Cells(i, 7).Text
+                    ' The new logdate is util.drLEFT of the old stored logdate with 2, followed by the
+                    ' edited column 1 text.
+                    ban = util.drLEFT(tel, 2) & lstItem.Cells(i, 1).Text
+                    name = lstItem.Cells(i, 2).Text
+                    strdata = lstItem.Cells(i, 4).Text
 
-        Dim id, name, tel, ban As String
-        For i = 0 To lstItem.RowCount - 1
-            If lstItem.Cells(i, 5).Text = "변경" Then
-                id = lstItem.Cells(i, 6).Text
-                tel = lstItem.Cells(i, 7).Text
-                ' The new logdate is util.drLEFT of the old stored logdate with 2, followed by the
-                ' edited column 1 text.
-                ban = util.drLEFT(tel, 2) & lstItem.Cells(i, 1).Text
-                name = lstItem.Cells(i, 2).Text
-                strdata = lstItem.Cells(i, 4).Text
-
-                ' OleDb binds ? markers by position and ignores the names, so the AddWithValue
-                ' calls must stay in this order; the WHERE uses the loaded values from columns 6
-                ' and 7, not the edited ones.
-                cmd.CommandText = "update t_staff set logdate = ?, sf_id = ?, sf_time = ? where sf_delcase = ? and logdate = ?"
-                cmd.Parameters.Clear()
-                cmd.Parameters.AddWithValue("@logdate", ban)
-                cmd.Parameters.AddWithValue("@sf_id", name)
-                cmd.Parameters.AddWithValue("@sf_time", strdata)
-                cmd.Parameters.AddWithValue("@sf_delcase", id)
-                cmd.Parameters.AddWithValue("@old_logdate", tel)
-                cmd.ExecuteNonQuery()
-            End If
-        Next i
-        ' Reached only when every update succeeded; an exception leaves the flag set, so the next
-        ' call tries all marked rows again.
-        m_bLStatus = False
-
-        connPage.Close()
+                    ' OleDb binds ? markers by position and ignores the names, so the AddWithValue
+                    ' calls must stay in this order; the WHERE uses the loaded values from columns 6
+                    ' and 7, not the edited ones.
+                    cmd.CommandText = "update t_staff set logdate = ?, sf_id = ?, bc_phone = ? where sf_delcase = ? and logdate = ?"
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@logdate", ban)
+                    cmd.Parameters.AddWithValue("@sf_id", name)
+                    cmd.Parameters.AddWithValue("@bc_phone", strdata)
+                    cmd.Parameters.AddWithValue("@sf_delcase", id)
+                    cmd.Parameters.AddWithValue("@old_logdate", tel)
+                    cmd.ExecuteNonQuery()
+                End If
+            Next i
+            ' Reached only when every update succeeded; an exception leaves the flag set, so the next
+            ' call tries all marked rows again.
+            m_bLStatus = False
+        Finally
+            connPage.Close()
+        End Try
         If bLF읽기 Then
             F읽기()
         End If
@@ -254,8 +257,8 @@ Public Class LogInPc
         Try
             Dim i As Integer
             For i = 0 To Me.lstItem.RowCount - 1
-                sz = lstItem.Cells(i, 2).Text
-                szid = lstItem.Cells(i, 1).Text
+                sz = lstItem.Cells(i, 6).Text
+                szid = lstItem.Cells(i, 2).Text
                 ' Ticked rows get sf_display 3 and so drop out of F읽기's sf_display = 9 list;
                 ' unticked rows get 9 and stay listed.
                 If lstItem.Cells(i, 0).Value = True Then
@@ -264,7 +267,7 @@ Public Class LogInPc
                     cmd.CommandText = "update t_staff set sf_display = 9 where sf_id = ? and sf_delcase = ?"
                 End If
                 cmd.Parameters.Clear()
-                ' sf_id is matched to column 1 text and sf_delcase to column 2 text, in the order
+                ' sf_id is matched to column 2 text and sf_delcase to column 6 text, in the order
                 ' of the ? markers.
                 cmd.Parameters.AddWithValue("@sf_id", szid)
                 cmd.Parameters.AddWithValue("@sf_delcase", sz)
@@ -352,17 +355,20 @@ Public Class LogInPc
 
         Dim connPage As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         connPage.Open()
-        Dim cmd As System.Data.OleDb.OleDbCommand = connPage.CreateCommand()
+        Try
+            Dim cmd As System.Data.OleDb.OleDbCommand = connPage.CreateCommand()
 
-        ' Column 2 holds the value loaded from sf_id, used here as the sf_delcase key.
-        s1 = lstItem.Cells(n, 2).Text
-        cmd.CommandText = "delete from t_staff where sf_delcase = ?"
-        cmd.Parameters.AddWithValue("@sf_delcase", s1)
-        cmd.ExecuteNonQuery()
+            ' Column 6 holds the value loaded from sf_delcase, used here as the key.
+            s1 = lstItem.Cells(n, 6).Text
+            cmd.CommandText = "delete from t_staff where sf_delcase = ?"
+            cmd.Parameters.AddWithValue("@sf_delcase", s1)
+            cmd.ExecuteNonQuery()
 
-        ' Logged on the same connection before it is closed.
-        MainUt.F작업로그기록(connPage, s1, "로그인정보 [로그인정보 삭제]", False)
-        connPage.Close()
+            ' Logged on the same connection before it is closed.
+            MainUt.F작업로그기록(connPage, s1, "로그인정보 [로그인정보 삭제]", False)
+        Finally
+            connPage.Close()
+        End Try
 
         F읽기()
     End Sub
