@@ -271,8 +271,8 @@ Public Class MAEIB
 
         ReDim solta(-1)
         For row = 0 To dt.Rows.Count - 1
-            If ASCAN(solta, dt.Rows(row).Item("SHIPCODE")) = -1 Then
-                AADD(solta, dt.Rows(row).Item("SHIPCODE"))
+            If ASCAN(solta, dt.Rows(row).Item("품목코드")) = -1 Then
+                AADD(solta, dt.Rows(row).Item("품목코드"))
             End If
         Next
         If solta.Length = 0 Then
@@ -302,6 +302,7 @@ Public Class MAEIB
                 " WHERE 전표     >= " & a시작품목 & _
                 "   AND 전표     <= " & a끝품목 & _
                 " " & a정렬
+        Try
         ADO = New OleDbDataAdapter(s전표, conn)
         dt품목 = New DataTable
         ADO.Fill(dt품목)
@@ -319,7 +320,9 @@ Public Class MAEIB
         s전표 = UNION_ALL_전표(s출력시작년도, s출력종료년도, s전표, 1)
         ADO = New OleDbDataAdapter(s전표, conn)
         ADO.Fill(dt)
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
         n최대값 = n최대값 + dt.Rows.Count
 
@@ -417,7 +420,7 @@ Public Class MAEIB
                             frm.fpS.Cells(master_row, frm.pos("입고이익", True)).Value -= 매입이익  '입고이익
                         End If
                     End If
-                ElseIf (i채권 = 2 Or i채권 = 4) And mCust = int년도 Then '금액, 이자, 수금, 금액-이자-수금
+                ElseIf (i채권 = 2 Or i채권 = 4) And int년도 < s출력종료년도 Then '금액, 이자, 수금, 금액-이자-수금
                     frm.fpS.Cells(master_row, frm.pos("전년매출", True)).Value += 수량
                     frm.fpS.Cells(master_row, frm.pos("전년미수", True)).Value += PANVAT(v10, v11)
                 End If
