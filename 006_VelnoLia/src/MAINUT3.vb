@@ -30,6 +30,7 @@ Module MAINUT3
                 c우편번호.Text = frm.c우편번호
                 c주소.Text = frm.c주소
             End If
+            frm.Dispose()
         Else
             ' F검색 searches the current address first. When it returns False, no dialog appears and
             ' both boxes keep their text.
@@ -509,6 +510,7 @@ Module MAINUT3
                 r1(1) = ""
                 r1(2) = ""
                 r1(3) = _re거래처
+                frm.Dispose()
             End If
             ' Slot 4 is set after the branch, so OK and cancel both carry the same _re거래처코드. It is
             ' still empty on this path.
@@ -609,6 +611,7 @@ Module MAINUT3
                 r1(1) = ""
                 r1(2) = ""
                 r1(3) = _re거래처
+                frm.Dispose()
             End If
             r1(4) = _re거래처코드
             Return r1
@@ -743,9 +746,9 @@ Module MAINUT3
             ' Each piece's own timestamp goes into @미수금액 as text.
             dbcmd.Parameters("@미수금액").Value = util.TimeStamp() '발생시간
             dbcmd.Parameters("@업무코드").Value = 0
-            ' The table name carries the server year through util.cYY, and util.REPL("?", 15)
-            ' builds the marker part.
-            dbcmd.CommandText = "delete from tiosheet" + util.cYY(config.x서버시계.Year) + " where 전표구분 = " + util.REPL("?", 15)
+            ' The table name carries the server year through util.cYY, and the sixteen markers
+            ' follow the order of the parameters above.
+            dbcmd.CommandText = "insert into tiosheet" + util.cYY(config.x서버시계.Year) + " (전표구분, 전표번호, 작성일자, 적요구분, 거래처코드, 진행경로, 적요, 결과, 순번, 단가여부, 단가, 비고, 할인금액, 할인율, 미수금액, 업무코드) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
             Try
                 dbcmd.ExecuteNonQuery()
             Catch ex As Exception
@@ -765,7 +768,10 @@ Module MAINUT3
         Dim conn As New OleDbConnection(config.ConnStr)
         conn.Open()
 
-        If aItemCode.Length = 0 Then Return False
+        If aItemCode.Length = 0 Then
+            conn.Close()
+            Return False
+        End If
 
         ' The ByRef array is resized to match aItemCode, so index j of the result belongs to
         ' aItemCode(j).
@@ -856,9 +862,10 @@ Module MAINUT3
                     a최종매출단가(j) = util.TRA(dt.DefaultView.Item(0).Item("Item_Price"), config.xxPICPR, "", -1, -1)
                 End If
             Else
-                ' Other databases look up the item code with DefaultView.Find, where -1 means no
-                ' row was found.
-                lngRow = dt.DefaultView.Find(k)
+                ' Other databases filter the view to the item code and take its first row, where
+                ' -1 means no row was found.
+                dt.DefaultView.RowFilter = "Item_Code =" + CStr(k)
+                lngRow = IIf(dt.DefaultView.Count = 0, -1, 0)
                 If lngRow = -1 Then
                     a최종매출단가(j) = "데이타없음"
                 Else
