@@ -164,7 +164,7 @@ Public Class MAKE_JEGOCOM
                         nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
 
                     Else
-                        c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                        c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
                         c.Value = c.Value + ea
                     End If
 
