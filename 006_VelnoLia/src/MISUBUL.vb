@@ -58,7 +58,10 @@ Public Class MISUBUL
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
             nYear = up출력년도.Value
-            If MainUt.MISUCHECK(eaFkVdCf4(2848124), SUBS(nYear, 3, 2) & eaFkVdCf4(2848138), Nothing) = False Then Return
+            If MainUt.MISUCHECK(eaFkVdCf4(2848124), SUBS(nYear, 3, 2) & eaFkVdCf4(2848138), Nothing) = False Then
+                Me.Cursor = System.Windows.Forms.Cursors.Arrow
+                Return
+            End If
 
             '-----------------------------------------------------------------------------------------
             '-----------전표 양식 설정
@@ -178,6 +181,7 @@ Public Class MISUBUL
 
             F관리자Print.fpS.RowCount = 0
 
+            Try
             While dRead.Read
                 Dim nTGWICHK As Boolean = False
                 Dim seyo As Integer = dRead(eaFkVdCf4(2848954))
@@ -239,6 +243,13 @@ Public Class MISUBUL
                     F관리자Print.fpS.Cells(i, F관리자Print.pos(eaFkVdCf4(2849396), True)).Text = TRG(NullToNum(dRead(eaFkVdCf4(2849414))) * 10000, config.xxPICGUM, eaFkVdCf4(2849432))
                 End If
             End While
+            Catch Exp As Exception
+                dRead.Close()
+                objCn.Close()
+                Me.Cursor = System.Windows.Forms.Cursors.Arrow
+                MsgBox(Exp.Message)
+                Exit Sub
+            End Try
 
             dRead.Close()
             objCn.Close()
