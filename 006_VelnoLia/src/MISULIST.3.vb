@@ -163,6 +163,8 @@ Partial Public Class MISULIST
         ' Both kinds are the starting choice; the option buttons are not part of the saved string.
         rd미수미지급.Checked = True
 
+        CFG키 = CFGTEXT
+        CFG기본값 = CFGVAL
         CFG현재값 = util.cfgRead(CFG키, CFG기본값, "")
         ' An empty read falls back to the default so that the position slicing below always has a
         ' string to cut.
