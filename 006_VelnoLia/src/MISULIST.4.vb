@@ -99,7 +99,12 @@ Partial Public Class MISULIST
         F항목갯수 = CInt(util.drVAL(util.SUBS(STR_P, 1, 2), True))
         ' CHK_FORM checks the count against the layout size before any index is read. NewFreeForm
         ' may rewrite STR_P, so the loop below decodes the returned string, not the stored one.
-        If Not FreeFormUtil.CHK_FORM(F항목갯수, ahak.GetUpperBound(0), STR_P, "") Then Exit Sub
+        If Not FreeFormUtil.CHK_FORM(F항목갯수, ahak.GetUpperBound(0), STR_P, "") Then
+            ahfj.Dispose()
+            Me.Cursor = Cursors.Arrow
+            Thread시작버튼처리(False)
+            Exit Sub
+        End If
         STR_P = FreeFormUtil.NewFreeForm(F항목갯수, STR_P)
         For ii = 1 To F항목갯수
             jj = CInt(util.drVAL(util.SUBS(STR_P, (ii - 1) * 3 + 4, 3), True))
@@ -1204,6 +1209,8 @@ Partial Public Class MISULIST
                         If .Item("") <> 거래처코드 Then Exit For
                         agzo = CInt(.Item(""))
                         agze = CStr(.Item(""))
+                        agzp = CInt(.Item(""))
+                        agzq = CInt(.Item(""))
                         agzv = CDec(.Item(""))
                         agzw = CDec(.Item(""))
                         If 거래처코드 = agzp Then
