@@ -383,10 +383,10 @@ Partial Public Class MISULIST
 
 	Private Sub bt금년_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt금년.Click
 		Try
-			' Both ends are built from the first two characters of the clock date's DTOC text plus
+			' Both ends are built from the first four characters of the clock date's DTOC text plus
 			' fixed suffixes; AddYears(0) leaves the date unchanged.
-			dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 2) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871358))
-			dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 2) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871374))
+			dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 4) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871358))
+			dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0), False, 0), 4) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871374))
 		Catch EX As Exception
 		End Try
 
@@ -395,8 +395,8 @@ Partial Public Class MISULIST
 	Private Sub bt전년_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt전년.Click
 		Try
 			' Works from dt1 shifted back a year, and the end date is then built from the new dt1.
-			dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 2) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871390))
-			dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 2) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871406))
+			dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 4) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871390))
+			dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 4) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2871406))
 		Catch EX As Exception
 		End Try
 	End Sub
