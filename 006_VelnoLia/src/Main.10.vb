@@ -427,8 +427,9 @@ Partial Public Class Main
         n메인로고폼.Thread우하단배너()
 
         '배너로고에 대한 정보창
-        Dim 로고정보 = New LOGOinfo
-        로고정보.ShowDialog()
+        Using 로고정보 = New LOGOinfo
+            로고정보.ShowDialog()
+        End Using
 
     End Sub
     Private Sub bt전체입력_Click(sender As Object, e As EventArgs) Handles bt전체입력.Click
