@@ -125,29 +125,33 @@ Partial Public Class Main
             Exit Sub
         Else
             bLogoutBusy = True
-            ' The earlier window state is restored only when the password passes. After a failed
-            ' check the window stays minimized.
-            Dim s As System.Windows.Forms.FormWindowState = Me.WindowState
-            Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
+            Try
+                ' The earlier window state is restored only when the password passes. After a failed
+                ' check the window stays minimized.
+                Dim s As System.Windows.Forms.FormWindowState = Me.WindowState
+                Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
 
-            Dim bPass As Boolean = F패스워드검사()
-            If bPass = True Then
-                config.n로그아웃타이머 = 0
-                Me.WindowState = s
-            Else
-                SIGN("로그아웃", 2, , True, False, True)
+                Dim bPass As Boolean = F패스워드검사()
+                If bPass = True Then
+                    config.n로그아웃타이머 = 0
+                    Me.WindowState = s
+                Else
+                    SIGN("로그아웃", 2, , True, False, True)
 
-                Dim conn1 As New OleDb.OleDbConnection(config.ConnStr)
-                conn1.Open()
+                    Using conn1 As New OleDb.OleDbConnection(config.ConnStr)
+                        conn1.Open()
 
-                F작업로그기록(conn1, "로그아웃", "로그아웃처리", False, "", 0)
-                conn1.Close()
+                        F작업로그기록(conn1, "로그아웃", "로그아웃처리", False, "", 0)
+                        conn1.Close()
+                    End Using
 
-                F정상종료플래그(True)
+                    F정상종료플래그(True)
 
-                config.x종료 = True
-            End If
-            bLogoutBusy = False
+                    config.x종료 = True
+                End If
+            Finally
+                bLogoutBusy = False
+            End Try
         End If
     End Sub
 
@@ -215,7 +219,7 @@ Partial Public Class Main
                     Try
                         ' One connection serves both the work log and the seat release. Any
                         ' exception is sent to F에러리포트 and the shutdown goes on.
-                        Dim conn As New OleDb.OleDbConnection(config.ConnStr)
+                        Using conn As New OleDb.OleDbConnection(config.ConnStr)
                         conn.Open()
 
                         ' The fourth argument is True only for the 직원 and 지사장 roles.
@@ -244,6 +248,7 @@ Partial Public Class Main
                             KeyCommand("-", "")
                         End If
                         conn.Close()
+                        End Using
                     Catch ex As Exception
                         F에러리포트("종료시 허용사용자수 하나 줄임 실패." & ex.Message, Application.StartupPath, False)
                     End Try
