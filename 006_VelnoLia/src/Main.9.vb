@@ -182,6 +182,7 @@ Partial Public Class Main
             '업데이트 다운로드
             If uploadDelete Then
                 MsgBox(Protect.Str(2733338), 16, Protect.Str(2733532))
+                tm_1sec.Enabled = True
                 Exit Sub
             End If
 
@@ -742,6 +743,8 @@ Partial Public Class Main
                                 스케줄출력 = 스케줄출력 & timeCode & Protect.Str(2737276) & row(Protect.Str(2737282)) & Protect.Str(2737294)
 
                             Else '< 차기타임 스케줄출력 >--------------------------------------------------------
+
+                                timeCode = SUBS(row(Protect.Str(2737236)), 12, 5)
 
                                 스케줄출력_D1 = 스케줄출력_D1 & timeCode & Protect.Str(2737302) & row(Protect.Str(2737308)) & Protect.Str(2737320)
 
