@@ -208,7 +208,7 @@ Partial Public Class MainMdi
 
         ' The alarm check runs only while the shown date equals the virtual clock and the last two
         ' characters of its long time text match a set text.
-        If dt1.Value.Date = config.x가상시계 AndAlso util.drRIGHT(config.x가상시계.ToLongTimeString, 2) = ProtectedStrings.Text(2746440) Then
+        If dt1.Value.Date = config.x가상시계.Date AndAlso util.drRIGHT(config.x가상시계.ToLongTimeString, 2) = ProtectedStrings.Text(2746440) Then
             Try : F실시간알람() : Catch : End Try  '알람 체크
         End If
     End Sub
@@ -359,7 +359,7 @@ Partial Public Class MainMdi
         If ProtectedStrings.IsSkipped(14360) Then Exit Sub
         ' The schedule-entry caption names the date only when the shown date is not the virtual
         ' clock's.
-        If dt1.Value.Date = config.x가상시계 Then
+        If dt1.Value.Date = config.x가상시계.Date Then
             ctm일정입력.Text = ProtectedStrings.Text(2746632)
         Else
             ctm일정입력.Text = util.DTOC4(dt1.Value, False) & ProtectedStrings.Text(2746654)
@@ -451,8 +451,11 @@ Partial Public Class MainMdi
             th일정.Start()
         End If
     End Sub
+    Private ReadOnly o일정잠금 As New Object
     Private Sub F초기화_일정thread()
-        is일정표시요청 = F초기화_일정()
+        SyncLock o일정잠금
+            is일정표시요청 = F초기화_일정()
+        End SyncLock
     End Sub
 
 
