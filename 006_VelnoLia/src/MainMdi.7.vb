@@ -119,9 +119,8 @@ Partial Public Class MainMdi
         ' leaves it blank, and 일정표시 is not called in that case.
         fps.RowCount = 0
         If Not afug Is Nothing Then
-            ' This count is taken under whatever filter the view already holds, before the new
-            ' date's filter is set.
-            If afug.DefaultView.Count = 0 Then Exit Sub
+            ' This count is taken over all rows of the table, regardless of any view filter.
+            If afug.Rows.Count = 0 Then Exit Sub
             '스케줄정보 읽어오기..
             afug.DefaultView.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2746924) + util.DTOC4(dt1.Value, False) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2746974)
             afug.DefaultView.Sort = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2746980)
