@@ -24,6 +24,9 @@ Partial Public Class MainMdi
         n높이 = 70
         ' Old buttons and labels are removed here, so every call starts from an empty panel and
         ' never stacks duplicates.
+        Do While pbx날씨.Controls.Count > 0
+            pbx날씨.Controls(0).Dispose()
+        Loop
         pbx날씨.Controls.Clear()
         lbl오늘 = New Label
         lbl내일 = New Label
@@ -126,7 +129,7 @@ Partial Public Class MainMdi
         n최저위치 = -1
         n최고위치 = -1
         nY = nY + (n높이 + 13)
-        ReDim btn오늘날씨(o날씨.al내일.Count)
+        ReDim btn내일날씨(o날씨.al내일.Count)
         For i = 0 To o날씨.al내일.Count - 1
             ' When btn내일날씨 has fewer slots than tomorrow's list, the loop stops and the remaining
             ' hours are not shown.
@@ -226,7 +229,7 @@ Partial Public Class MainMdi
         Me.OnOff컨트롤()
     End Sub
     Private Sub ctm추억의아이콘2016_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm추억의아이콘2016.Click
-        cfg("추억의아이콘2016", CStr(2))
+        cfg("추억의아이콘", CStr(2))
         Me.ctm현재아이콘.Checked = False
         Me.ctm추억의아이콘2006.Checked = False
         Me.ctm추억의아이콘2016.Checked = True
