@@ -390,7 +390,7 @@ Partial Public Class MainMdi
                 If i > -1 Then
                     aft즐겨찾기폰트(c11) = al메뉴번호(i)
                 ElseIf i = -1 Then
-                    Dim s1 = drAT(kp달러표시, config.al전체메뉴(c11), False)
+                    Dim s1 = drAT(kp문자6, config.al전체메뉴(c11), False)
                     If s1 > 0 Then
                         Me.aft즐겨찾기폰트(c11) = SUBS(config.al전체메뉴(c11), s1 + 1, 10000000).Trim
                     Else
