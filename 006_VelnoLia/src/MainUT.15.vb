@@ -84,7 +84,7 @@ Partial Module MainUt
         ElseIf config.cfgFPART = "대분류" Then
             Return "대분류"
         End If
-        Return "대분류[" & config.cfgFPART
+        Return "대분류[" & config.cfgFPART & "]"
     End Function
 
 
@@ -152,8 +152,8 @@ Partial Module MainUt
         Dim drP As OleDb.OleDbDataReader = cmd1.ExecuteReader()
         ' If no row matches, noPART stays True and the stored ID and mode are cleared below.
         If drP.Read() Then
-            ' The stored setting is overwritten with the row's NAME.
-            cfg("PART아이디", drP("NAME"))
+            ' The stored setting is overwritten with the row's ID.
+            cfg("PART아이디", drP("ID"))
             config.cfgFPART = drP("PNAME")
 
             For nn = 1 To 50
