@@ -305,7 +305,9 @@ Function WOLGEMAGAM(ByVal ParaConn As OleDb.OleDbConnection, ByVal p날짜지정
         If util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2817822), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2817846), "") = 2 Then dlg.ShowDialog() Else dlg.ILMAGANG()
         ' Both paths are judged by dlg.DialogResult, so the direct ILMAGANG path returns True only
         ' if it leaves DialogResult set to OK.
-        If dlg.DialogResult = Windows.Forms.DialogResult.OK Then Return True Else Return False
+        Dim isOK As Boolean = (dlg.DialogResult = Windows.Forms.DialogResult.OK)
+        dlg.Dispose()
+        If isOK Then Return True Else Return False
     Else : dlg.Dispose() : Return True
     End If
 End Function
@@ -346,8 +348,10 @@ Function JEGOCHECK(ByVal oDr As VelnoLia.Dr_Web, ByVal al처리품목 As ArrayLi
         dlg.al처리품목 = al처리품목
         ' The result of F무화면실행 becomes this check's result, so whether the caller goes on depends
         ' on what that form reports.
-        Return dlg.F무화면실행(oDr)
-    Else : Return True
+        Dim isPass As Boolean = dlg.F무화면실행(oDr)
+        dlg.Dispose()
+        Return isPass
+    Else : dlg.Dispose() : Return True
     End If
 End Function
 End Module
