@@ -166,6 +166,7 @@ Partial Module MainUt
                 ' The whole file is read into a single array sized to its length.
                 Dim b() As Byte = New [Byte](Fs.Length - 1) {}
                 Fs.Read(b, 0, Fs.Length)
+                sR.Close()
 
                 ' OLE DB parameters are positional, so the order they are added must match the
                 ' order of the ? placeholders.
@@ -221,6 +222,7 @@ Partial Module MainUt
                 Dim sR As New StreamReader(Fs)
                 Dim b() As Byte = New [Byte](Fs.Length - 1) {}
                 Fs.Read(b, 0, Fs.Length)
+                sR.Close()
 
                 cm.Parameters.Clear()
                 cm.Parameters.Add("?", OleDbType.Integer).Value = 파일사이즈
@@ -255,6 +257,7 @@ Partial Module MainUt
         Dim cn As New OleDbConnection(ConnStr)
         Dim cm As OleDbCommand
 
+        Try
         cn.Open()
         cm = cn.CreateCommand
         cm.CommandTimeout = 1000
@@ -268,7 +271,12 @@ Partial Module MainUt
 
         ' The cleanup is logged over the same connection before it closes.
         F작업로그기록(cn, "로그테이블이 청소되었습니다.", "", False, "", 0, "")
-        cn.Close()
+        Catch ex As Exception
+            util.F에러리포트("[SQL로그삭제]" & ex.Message, "", False)
+            Exit Sub
+        Finally
+            cn.Close()
+        End Try
         MsgBox("로그테이블을 청소하였습니다.")
     End Sub
 
@@ -294,10 +302,10 @@ Partial Module MainUt
 
             ' Every value is quote-escaped, and the timestamp comes from the database's Now()
             ' rather than the local clock.
-            SQL = "INSERT INTO [dr_smart] (user_id,rs_id,rs_no,cpu_name,comp_name,comp_no,up_date,job_idx) " _
+            SQL = "INSERT INTO [dr_smart] (user_id,rs_id,cpu_name,comp_name,comp_no,up_date,job_idx) " _
             & "VALUES('" & Replace(xID, "'", "''") & "','" & Replace(x스마트서버ID, "'", "''") & "'," _
-            & "'" & Replace(cCPU, "'", "''") & "','" & Replace(cCOMPNO, "'", "''") & "'," _
-            & "'" & Replace(cCPNAME, "'", "''") & "',Now(),'" & Replace(cHISTORY, "'", "''") & "')"
+            & "'" & Replace(cCPU, "'", "''") & "','" & Replace(cCPNAME, "'", "''") & "'," _
+            & "'" & Replace(cCOMPNO, "'", "''") & "',Now(),'" & Replace(cHISTORY, "'", "''") & "')"
 
             cm.CommandText = SQL
             cm.ExecuteNonQuery()
