@@ -258,6 +258,8 @@ L0: '
         nMaxXeft = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
         nMaxTop = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
 
+        Return True
+
 	End Function
 
     ''' <summary>
