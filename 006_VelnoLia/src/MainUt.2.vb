@@ -107,8 +107,8 @@ Partial Module MainUt
       .Add(New Object() {"dfmreq", "DFMREQCONTENT", 20, -1})
       .Add(New Object() {"dfmreq", "DFMREQTITLENM", 30, 0})
       .Add(New Object() {"dfmreqlist", "DFMREQLISTITEM", 20, -1})
-      ' Length 10000 adds the column as DB_memo when it is missing; an existing string column
-      ' whose length differs is altered to DB_varchar(10000), except in dfmtm on "w".
+      ' Length 10000 adds the column as DB_memo when it is missing; like 4000, no ALTER is run
+      ' for it once the column exists.
       .Add(New Object() {"dfmreq", "DFMREQATTCH", 10000, -1})
       ' Length 4000 is never altered once the column exists; when it is missing it is added as
       ' DB_memo on "w" and as DB_varchar(4000) otherwise.
@@ -445,7 +445,7 @@ Partial Module MainUt
               connUpdate.Open()
               SV_Extender(connUpdate)
               connUpdate.Close()
-            ElseIf n필드길이 <> 4000 Then
+            ElseIf n필드길이 <> 4000 AndAlso n필드길이 <> 10000 Then
               ' Example: DFMMONCODE with live length 30 and expected length 50 gives "alter table
               ' dfmmon alter column DFMMONCODE " & DB_varchar & "(50)".
               c_문장 = "alter table " & c테이블이름 & " alter column " & c필드이름 & " " & DB_varchar & "(" & n필드길이 & ")"
