@@ -71,11 +71,11 @@ Partial Module MainUt
                         Return False
                     End Try
                 End If
-                ' A fresh form discards the earlier list, and the rebuilt list skips the x전체테이블
-                ' test that the first pass applied.
+                ' A fresh form discards the earlier list, and the rebuilt list applies the same
+                ' x전체테이블 test as the first pass.
                 frmMisuJego = New frmMisuJego
                 For I = 0 To DT.Rows.Count - 1
-                    If NullToNum(DT.Rows(I).Item("잔액")) = 0 Then arrStrADD(frmMisuJego.aMisuStat, drLEFT(DT.Rows(I).Item("L품목코드"), 5))
+                    If NullToNum(DT.Rows(I).Item("잔액")) = 0 AndAlso StrASCAN(x전체테이블, "jd" & drLEFT(DT.Rows(I).Item("L품목코드"), 2)) > -1 Then arrStrADD(frmMisuJego.aMisuStat, drLEFT(DT.Rows(I).Item("L품목코드"), 5))
                 Next
             Else
                 ' Reached when the user answers No or the prompt is suppressed. Either way today
@@ -166,8 +166,8 @@ NEXTDR2:
         ElseIf SUBS(MDATE, 3, 1) = "1" And MDATE.Trim.Length = 8 Then
             cCMD.CommandText = "DELETE FROM MISU WHERE  LEFT(MISU.품목코드,5) IN (?)"
             cCMD.Parameters.AddWithValue("?", drLEFT(MDATE, 5))
-            ' When the DELETE's ExecuteScalar result equals 0, the JAN rows for the exact
-            ' eight-character code are copied in. Otherwise existing MISU rows take REFERENCE, 잔액
+            ' When the DELETE's ExecuteScalar result equals 0, the JAN rows sharing the
+            ' five-character prefix are copied in. Otherwise existing MISU rows take REFERENCE, 잔액
             ' and VAT from JAN rows sharing the five-character prefix.
             If cCMD.ExecuteScalar = 0 Then
                 ' A new command is built because the old one still carries the DELETE text and its
@@ -176,8 +176,8 @@ NEXTDR2:
                 cCMD.CommandTimeout = 1000
                 ' SELECT * into MISU needs MISU and JAN to have the same columns in the same
                 ' order.
-                cCMD.CommandText = "INSERT INTO MISU SELECT * FROM JAN WHERE LEFT(JAN.품목코드,8) = ?"
-                cCMD.Parameters.AddWithValue("?", MDATE)
+                cCMD.CommandText = "INSERT INTO MISU SELECT * FROM JAN WHERE LEFT(JAN.품목코드,5) = ?"
+                cCMD.Parameters.AddWithValue("?", drLEFT(MDATE, 5))
                 cCMD.ExecuteNonQuery()
             Else
                 cCMD = oDr.Conn.CreateCommand
@@ -221,15 +221,15 @@ NEXTDR2:
             Conn.Close()
 
             If MDATE = "" Then
-                ' With no MDATE, only eight-character codes passing the SUBSTR test from the
+                ' With no MDATE, only eight-character codes passing the SUBSTRING test from the
                 ' current year (TodayYY) onward stay in the view.
-                DT.DefaultView.RowFilter = "SUBSTR(품목코드,3,1)='1' and len(품목코드)=8 and left(품목코드,2) >='" & TodayYY() & "'"
+                DT.DefaultView.RowFilter = "SUBSTRING(품목코드,3,1)='1' and len(품목코드)=8 and SUBSTRING(품목코드,1,2) >='" & TodayYY() & "'"
             Else
                 ' Years before svSTARTYEAR count as already settled, so the method returns True
                 ' without showing anything.
                 If Val(YEAR4(drLEFT(MDATE, 2))) < svSTARTYEAR Then Return True
-                DT.DefaultView.RowFilter = "SUBSTR(품목코드,3,1)='1' and len(품목코드)=8 and  LEFT(품목코드,5)  in " & _
-                                    drLEFT(MDATE, 5) & " and LEFT(품목코드,2) ='" & drLEFT(MDATE, 2) & "'"
+                DT.DefaultView.RowFilter = "SUBSTRING(품목코드,3,1)='1' and len(품목코드)=8 and  SUBSTRING(품목코드,1,5)  in ('" & _
+                                    drLEFT(MDATE, 5) & "') and SUBSTRING(품목코드,1,2) ='" & drLEFT(MDATE, 2) & "'"
             End If
             DT.DefaultView.Sort = "품목코드"
 
@@ -273,8 +273,8 @@ NEXTDR2:
             If oCmd.ExecuteScalar = 0 Then
                 oCmd = Conn.CreateCommand
                 oCmd.CommandTimeout = 1000
-                oCmd.CommandText = "INSERT INTO MISU SELECT * FROM JAN WHERE LEFT(JAN.품목코드,8) = ?"
-                oCmd.Parameters.AddWithValue("?", MDATE)
+                oCmd.CommandText = "INSERT INTO MISU SELECT * FROM JAN WHERE LEFT(JAN.품목코드,5) = ?"
+                oCmd.Parameters.AddWithValue("?", drLEFT(MDATE, 5))
                 oCmd.ExecuteNonQuery()
             Else
                 oCmd = Conn.CreateCommand
@@ -378,8 +378,8 @@ NEXTDR22:
     ''' </summary>
     Public Function isCHA(ByVal i As Integer) As Boolean
         '현금,예금,미지급금,채무,가수금
-        If (SUBS(GURARR(i), 1, 1) = "1" Or SUBS(GURARR(i), 1, 1) = "2" Or SUBS(GURARR(i), 1, 4) = "2110") And GURSTR_Int_Str(i, 1, "") <> "91" Or
-            SUBS(GURARR(i), 1, 1) = "3" And GURSTR_Int_Str(i, 1, "") = "91" Then
+        If (SUBS(GURARR(i), 1, 1) = "1" Or SUBS(GURARR(i), 1, 1) = "2" Or SUBS(GURARR(i), 1, 4) = "2110") And GURSTR_Int_Str(i, 2, "") <> "91" Or
+            SUBS(GURARR(i), 1, 1) = "3" And GURSTR_Int_Str(i, 2, "") = "91" Then
             Return True
         Else
             Return False
