@@ -332,6 +332,7 @@ Public Class C지점고정
             gb본지점선택.Visible = False
             Tab지점.TabPages(1).Visible = False
             Tab지점.TabPages(1).Enabled = False
+            Tab지점.TabPages.Remove(Tab지점.TabPages(1))
         End If
 
     End Sub
@@ -371,7 +372,7 @@ Public Class C지점고정
         If is지점고정 Then
             JIWORK = 2
             Dim a고정코드(0) As Integer
-            a고정코드(0) = F지점고정거래처코드(config.x지점고정)
+            a고정코드(0) = aglb
             Return a고정코드
 
         End If
@@ -397,7 +398,7 @@ Public Class C지점고정
             End If
         End If
 
-        If JIWORK = 1 Then
+        If JIWORK = 1 Or JIWORK = -1 Then
         Else
             If is한군데지점only Then
                 If GARR.Length <> 1 Then
