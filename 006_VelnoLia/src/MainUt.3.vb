@@ -55,7 +55,7 @@ Partial Module MainUt
         If is전체미수처리 Then
             ReDim dtTemp(ArrList.Count - 1)
             For i = 0 To ArrList.Count - 1
-                sqlUp = "update " & ArrList(i)
+                sqlUp = "select * from " & ArrList(i)
                 daTemp = New OleDbDataAdapter(sqlUp, connUpdate)
                 dtTemp(i) = New DataTable
                 daTemp.FillSchema(dtTemp(i), SchemaType.Source)
@@ -84,7 +84,10 @@ Partial Module MainUt
             connUpdate.Open()
             Exit Sub
         End If
-        sqlUp = "update " & ArrList(0)
+        If ArrList.Count = 0 Then
+            Exit Sub
+        End If
+        sqlUp = "select * from " & ArrList(0)
         daTemp = New OleDbDataAdapter(sqlUp, connUpdate)
         dtTemp(0) = New DataTable
         daTemp.FillSchema(dtTemp(0), SchemaType.Source)
@@ -107,6 +110,8 @@ Partial Module MainUt
                 connUpdate.Close()
             End Try
             connUpdate.Open()
+        Else
+            TRAN1.Rollback()
         End If
 
 
@@ -278,41 +283,53 @@ Partial Module MainUt
         ' getdate().
         If config.XDB = "A" Then
             connSpc = New OleDbConnection(config.ConnStr)
-            connSpc.Open()
-            cmdSpc = connSpc.CreateCommand()
-            cmdSpc.CommandTimeout = 1000
-            For iii = 0 To ArrList.Count - 1
-                cmdSpc.CommandText = "select count(*) from " & ArrList(iii)(0)
-                If cmdSpc.ExecuteScalar = 0 Then
-                    cmdSpc.CommandText = "insert into %1 (p1,p0) values ('" & ArrList(iii)(0) & "','" & ArrList(iii)(1) & "','" & ArrList(iii)(2) & "' )"
-                    cmdSpc.ExecuteNonQuery()
-                End If
-            Next
-            connSpc.Close()
+            Try
+                connSpc.Open()
+                cmdSpc = connSpc.CreateCommand()
+                cmdSpc.CommandTimeout = 1000
+                For iii = 0 To ArrList.Count - 1
+                    cmdSpc.CommandText = "select count(*) from " & ArrList(iii)(1)
+                    If cmdSpc.ExecuteScalar = 0 Then
+                        cmdSpc.CommandText = "insert into %1 (p1,p0) values ('" & ArrList(iii)(0) & "','" & ArrList(iii)(1) & "','" & ArrList(iii)(2) & "' )"
+                        cmdSpc.ExecuteNonQuery()
+                    End If
+                Next
+            Catch ex As Exception
+                F에러리포트(ex.Message, , False)
+            Finally
+                connSpc.Close()
+            End Try
         Else
 
 
             Dim conn As SqlClient.SqlConnection
             Dim cmd As SqlClient.SqlCommand
             conn = New SqlClient.SqlConnection(config.ConnStrSQL)
-            conn.Open()
-            cmd = conn.CreateCommand()
-            cmd.CommandTimeout = 1000
+            Try
+                conn.Open()
+                cmd = conn.CreateCommand()
+                cmd.CommandTimeout = 1000
 
-            ' With ANSI_WARNINGS off, SQL Server truncates over-long strings instead of failing
-            ' the insert. The setting is restored before the connection closes.
-            cmd.CommandText = "SET ANSI_WARNINGS OFF"
-            cmd.ExecuteNonQuery()
-            For iii = 0 To ArrList.Count - 1
-                cmd.CommandText = "select count(*) from " & ArrList(iii)(0)
-                If cmd.ExecuteScalar = 0 Then
-                    cmd.CommandText = "insert into %1 (p1,p0,rc) values ('" & ArrList(iii)(0) & "','" & ArrList(iii)(1) & "','" & ArrList(iii)(2) & "', getdate() )"
+                ' With ANSI_WARNINGS off, SQL Server truncates over-long strings instead of failing
+                ' the insert. The setting is restored before the connection closes.
+                cmd.CommandText = "SET ANSI_WARNINGS OFF"
+                cmd.ExecuteNonQuery()
+                For iii = 0 To ArrList.Count - 1
+                    cmd.CommandText = "select count(*) from " & ArrList(iii)(1)
+                    If cmd.ExecuteScalar = 0 Then
+                        cmd.CommandText = "insert into %1 (p1,p0,rc) values ('" & ArrList(iii)(0) & "','" & ArrList(iii)(1) & "','" & ArrList(iii)(2) & "', getdate() )"
+                        cmd.ExecuteNonQuery()
+                    End If
+                Next
+            Catch ex As Exception
+                F에러리포트(ex.Message, , False)
+            Finally
+                If conn.State = ConnectionState.Open Then
+                    cmd.CommandText = "SET ANSI_WARNINGS ON"
                     cmd.ExecuteNonQuery()
                 End If
-            Next
-            cmd.CommandText = "SET ANSI_WARNINGS ON"
-            cmd.ExecuteNonQuery()
-            conn.Close()
+                conn.Close()
+            End Try
         End If
 
     End Sub
