@@ -188,21 +188,31 @@ Partial Module MainUt
         ' limit.
         c전달내용 = StrIF(is긴급, "(긴) ", "") & c전달내용
         Dim frm As New SMSimg
+        Try
 
-        frm.tb발신전화콜백.Text = TR_CALLBACK
-        ' Messages of 90 or fewer prtLEN units go out as SMS; longer ones go out as LMS, each over
-        ' its own connection. The result is whatever the chosen send method returns.
-        If prtLEN(c전달내용) <= 90 Then
-            frm.SMSConn = New System.Data.OleDb.OleDbConnection(SMSConnStr)
-            frm.SMSConn.Open()
-            F서비스센터문자발송 = frm.F데이콤송신(c전화번호, c전달내용, c수신처메모, c비고사항메모, True, "")
-            frm.SMSConn.Close()
-        Else
-            frm.LMSConn = New System.Data.OleDb.OleDbConnection(LMSConnStr)
-            frm.LMSConn.Open()
-            F서비스센터문자발송 = frm.LMS송신(c전화번호, c전달내용, c수신처메모, c비고사항메모, True, "")
-            frm.LMSConn.Close()
-        End If
+            frm.tb발신전화콜백.Text = TR_CALLBACK
+            ' Messages of 90 or fewer prtLEN units go out as SMS; longer ones go out as LMS, each over
+            ' its own connection. The result is whatever the chosen send method returns.
+            If prtLEN(c전달내용) <= 90 Then
+                frm.SMSConn = New System.Data.OleDb.OleDbConnection(SMSConnStr)
+                frm.SMSConn.Open()
+                Try
+                    F서비스센터문자발송 = frm.F데이콤송신(c전화번호, c전달내용, c수신처메모, c비고사항메모, True, "")
+                Finally
+                    frm.SMSConn.Close()
+                End Try
+            Else
+                frm.LMSConn = New System.Data.OleDb.OleDbConnection(LMSConnStr)
+                frm.LMSConn.Open()
+                Try
+                    F서비스센터문자발송 = frm.LMS송신(c전화번호, c전달내용, c수신처메모, c비고사항메모, True, "")
+                Finally
+                    frm.LMSConn.Close()
+                End Try
+            End If
+        Finally
+            frm.Dispose()
+        End Try
 
     End Function
 
