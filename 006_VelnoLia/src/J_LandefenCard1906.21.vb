@@ -233,10 +233,10 @@ Partial Public Class J_LandefenCard1906
             AfterMultiMatch()
         Else
             ' The single-row path applies the same skip test to the active row only, with an empty
-            ' Then branch for skipped rows. This test also throws if 매칭구분 is not numeric.
+            ' Then branch for skipped rows.
             If (fpS.Cells(fpS.ActiveRowIndex, MatchingCol.pos(Col_책임부서, True, True)).Text <> "대리점" And _
                     fpS.Cells(fpS.ActiveRowIndex, MatchingCol.pos(Col_책임부서, True, True)).Text <> "대리점관리") Or _
-                    CDbl(fpS.Cells(fpS.ActiveRowIndex, MatchingCol.pos(Col_매칭구분, True, True)).Text) = 1 Or _
+                    Val(fpS.Cells(fpS.ActiveRowIndex, MatchingCol.pos(Col_매칭구분, True, True)).Text) = 1 Or _
                     fpS.Cells(fpS.ActiveRowIndex, Col구분).Text <> "" Then
 
             Else
