@@ -365,7 +365,7 @@ Partial Public Class J_LandefenCard1906
             ' Applies the same skip test, negated, to the active row only. This path leaves the
             ' progress bar and the "선택" boxes untouched.
             If Not (fpS.Cells(fpS.ActiveRowIndex, fp1.pos(mi.svr거래처명, True, True)).Text <> "" And fpS.Cells(fpS.ActiveRowIndex, fp1.pos(mi.svr거래처코드, True, True)).Text <> "X" Or _
-               CDbl(fpS.Cells(fpS.ActiveRowIndex, fp1.pos(mi.svr사용여부, True, True)).Text) = 1 Or _
+               Val(fpS.Cells(fpS.ActiveRowIndex, fp1.pos(mi.svr사용여부, True, True)).Text) = 1 Or _
                fpS.Cells(fpS.ActiveRowIndex, 거래처찾기열).Text <> "") Then
                 S거래처자동화(fpS.ActiveRowIndex)
             End If
