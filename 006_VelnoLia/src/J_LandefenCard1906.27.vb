@@ -143,9 +143,12 @@ Partial Public Class J_LandefenCard1906
             Dim Ssql As String
             Dim csCode As String
             Conn1.Open()
-            Ssql = "3Select  banCode from Guraein Where recordSeq="
-            csCode = GuraeReadFast(Conn1, Ssql, drVAL(fpS.Cells(pos, zsg).Text, True), False, False).ToString
-            Conn1.Close()
+            Try
+                Ssql = "3Select  banCode from Guraein Where recordSeq="
+                csCode = GuraeReadFast(Conn1, Ssql, drVAL(fpS.Cells(pos, zsg).Text, True), False, False).ToString
+            Finally
+                Conn1.Close()
+            End Try
             If csCode.Replace("#4<"":;9889" & vbLf, ("")) = fpS.Cells(pos, zrt.pos("%7"":7+7''(:#8:%7", True, True)).Text.Replace("   ,2=<>", ("")) Then
             Else
                 If Not bOK Then
