@@ -223,6 +223,10 @@ Partial Public Class J_LandefenCard1906
             Me.Cursor = Cursors.Arrow : fmL.Close() : F에러리포트("엑셀변환 오류 : " & ex.Message, "J_LandefenCard1906.zvo", False)
             MsgBox("에러발생..관리자 문의" & ex.Message) : Return False
         End Try
+        If isSUCCESS = False Then
+            Me.Cursor = Cursors.Arrow : fmL.Close()
+            MsgBox("에러발생..관리자 문의") : Return False
+        End If
         '------------------------------
         Try
             Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(s실행경로, s전체경로)
