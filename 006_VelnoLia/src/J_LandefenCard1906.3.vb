@@ -315,14 +315,14 @@ Partial Public Class J_LandefenCard1906
     End Sub
 
     ''' <summary>
-    ''' Shows or hides the pb시디 picture box and sets the cursor to Arrow when it is shown and
+    ''' Shows or hides the pb시디 picture box and sets the cursor to WaitCursor when it is shown and
     ''' Default when it is hidden.
     ''' </summary>
     Private Sub zug(ByVal bShow As Boolean)
 
         pb시디.Visible = bShow
         If bShow Then
-            Me.Cursor = Cursors.Arrow
+            Me.Cursor = Cursors.WaitCursor
         Else
             Me.Cursor = Cursors.Default
         End If
