@@ -184,6 +184,7 @@ tb계정.Text
         If is지출결의서자동저장 Then
             Dim t지출결의서 = New TIOSHEET(거래처, inLine)
             t지출결의서.ShowDialog()
+            t지출결의서.Dispose()
             is지출결의서자동저장 = False
         End If
     End Sub
@@ -253,10 +254,11 @@ next1:
             Next
         End If
 
+        fontTitle.Dispose()
         path = util.F엑셀파일저장폴더()
         ' Both output names share this clock-based base name, which pairs the .csv with the grid
         ' file given to the helper.
-        sFile = path + "\" + Format(config.x가상시계, "hhnnss")
+        sFile = path + "\" + Format(config.x가상시계, "HHmmss")
 
         Dim gridFile As String = sFile + "_grid.xls"
         Dim filename2 As String = sFile + ".csv"
