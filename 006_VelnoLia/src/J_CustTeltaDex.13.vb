@@ -346,6 +346,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
         ' One connection and one command serve every row of the batch.
         dbcon = New OleDbConnection(config.ConnStr)
         dbcon.Open()
+        Try
         dbcmd = dbcon.CreateCommand
         firstNo = 1
         ' After this step IOSHEET_B is one less than the number of ticked rows. For example, 3
@@ -376,7 +377,9 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
             End If
         Next
 
-        dbcon.Close()
+        Finally
+            dbcon.Close()
+        End Try
 
         ' The ticks are cleared only after the whole batch has run, so the next click starts from
         ' an empty selection.
