@@ -318,4 +318,33 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The passbook load of J_CustTeltaDex (aail) sums one deposit and one withdrawal once each and shows
+    ''' the deposit total as 입금 and the withdrawal total as 출금.
+    ''' </summary>
+    <Fact>
+    Public Sub CustTeltaDex_통장입출_합계는_입금과_출금을_한번씩_센다()
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE 통장입출 (번호 INTEGER, 일자 TEXT(8), 금액 DOUBLE, 은행 TEXT(20), 적요 TEXT(50), 출금금액 DOUBLE, 입금금액 DOUBLE, 메모 TEXT(50), 입금출금여부 TEXT(20), 변경순번 INTEGER, 처리순번 INTEGER, 구분 TEXT(20), 상대출금구분 TEXT(20), 언어 INTEGER, 사업장 TEXT(20))")
+        ProgramStart.Run(config.ConnStr, "INSERT INTO 통장입출 (번호, 일자, 금액, 은행, 출금금액, 입금금액, 변경순번, 처리순번, 사업장) VALUES (1, '20240105', 1000, '', 0, 1000, 1, 0, '본점')")
+        ProgramStart.Run(config.ConnStr, "INSERT INTO 통장입출 (번호, 일자, 금액, 은행, 출금금액, 입금금액, 변경순번, 처리순번, 사업장) VALUES (2, '20240106', 500, '', 500, 0, 1, 0, '본점')")
+        Dim f As New J_CustTeltaDex
+        Try
+            ' The grid's columns as the load looks them up (Load defines them from settings this run lacks).
+            Dim cols = {"거래일자", "거래일자_별칭", "금액", "은행", "적요", "출금금액", "입금금액", "메모", "번호", "변경순번", "변경", "상대출금구분", "상대출금", "상대입금구분", "처리순번", "dsc", "enm", "mny", "bal", "bno", "dpo", "sta", "mjo", "rem", "cfm"}
+            Dim fl(cols.Length - 1, 2) As String
+            For i = 0 To cols.Length - 1 : fl(i, 0) = cols(i) : fl(i, 1) = "" : fl(i, 2) = "" : Next
+            SetField(f, "aaef", New fp유틸(f.fp) With {.spFIELD = fl})
+            f.fpS.ColumnCount = cols.Length
+            SetField(f, "aafg", "일당직")
+            SetField(f, "aaez", "본점")
+            CType(f.GetType().GetProperty("dt1", NP).GetValue(f), DateTimePicker).Value = New Date(2024, 1, 1)
+            CType(f.GetType().GetProperty("dt2", NP).GetValue(f), DateTimePicker).Value = New Date(2024, 1, 31)
+            f.GetType().GetMethod("aail", NP).Invoke(f, Nothing)
+            Assert.Equal(2, f.fpS.RowCount)
+            Assert.StartsWith("입금: " & util.TRA(1000, , , -1, -1).Trim & "  출금: " & util.TRA(500, , , -1, -1).Trim & " ", f.lb합계.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
