@@ -56,15 +56,16 @@ Partial Public Class J_CustTeltaDex
     ''' overrides any employee that cfg사용자지정 loaded.
     ''' </summary>
     Private Sub J_CustTeltaDex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Each failed check shows a message and calls Close, but Close does not leave this sub, so
-        ' the second check runs even after the first fails.
+        ' Each failed check shows a message, closes the form and leaves this sub.
         If config.cfgFWORK_renbenor = 0 Then
             MsgBox("", MsgBoxStyle.OkOnly)
             Close()
+            Exit Sub
         End If
         If Not config.ChkPass("", 85, "") Then
             MsgBox("", MsgBoxStyle.OkOnly)
             Close()
+            Exit Sub
         End If
 
         aaef = New fp유틸(fp)
