@@ -463,9 +463,9 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
             If util.NullToStr(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340750))) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340762) Then '단종
                 lstItem.Rows(i행).ForeColor = Color.Silver
             End If
-            ' The row is set in the bold font 폰트128 only when abzu has rows, the checkbox is
-            ' on, a customer is chosen and the item has a non-blank entry in abzu.
-            If abzu.Rows.Count > 0 AndAlso ck거래품목굵게표시.Checked AndAlso p거래처코드 > 0 Then
+            ' The row is set in the bold font 폰트128 only when abzu was loaded and has rows, the
+            ' checkbox is on, a customer is chosen and the item has a non-blank entry in abzu.
+            If abzu IsNot Nothing AndAlso abzu.Rows.Count > 0 AndAlso ck거래품목굵게표시.Checked AndAlso p거래처코드 > 0 Then
                 Dim p As Integer = abzu.DefaultView.Find(i품목)
                 If p > -1 AndAlso util.NullToStr(abzu.DefaultView.Item(p)(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340768))).Trim.Length > 0 Then
                     lstItem.Rows(i행).Font = 폰트128
