@@ -29,6 +29,7 @@ Partial Module ItemUT
             SEEK_MAIN = STRT(SEEK_MAIN, "[P]", "")
             SEEK_SUB = STRT(SEEK_SUB, "[P]", "")
         End If
+        Dim 원문 As String = SEEK_MAIN
         SEEK_MAIN = SEEK_MAIN.Replace("\", "\\").Replace("'", "''")
         SEEK_SUB = SEEK_SUB.Replace("\", "\\").Replace("'", "''")
         '---------------------------------------
@@ -101,7 +102,7 @@ Partial Module ItemUT
             Case 6
                 RtnValue = "WHERE 관리번호 LIKE '%" & SEEK_MAIN & "%'" & MyAnswer & " OR 품목명 LIKE '%" & SEEK_MAIN & "%'"
             Case 7 '관리번호검색(1.10건까지읶는것)
-                RtnValue = "WHERE 관리번호 LIKE '%" & SEEK_MAIN & "%'" & MyAnswer & " OR 품목명 LIKE '" & drLEFT(SEEK_MAIN, 12) & "%'"
+                RtnValue = "WHERE 관리번호 LIKE '%" & SEEK_MAIN & "%'" & MyAnswer & " OR 품목명 LIKE '" & drLEFT(원문, 12).Replace("\", "\\").Replace("'", "''") & "%'"
             Case 8
                 RtnValue = "WHERE 관리번호 LIKE '%" & SEEK_MAIN & "%'" & MyAnswer & " OR 품목명 LIKE '%" & SEEK_MAIN & "%' OR  첫글자규격1 LIKE '" & SEEK_MAIN & "%'"
             Case 9
