@@ -182,4 +182,20 @@ Public Class TablesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' ItemUT.ITEMSUB reads an item's 적립율 and 할인율 from itemtab for the price and stock lists; an item whose 적립율
+    ''' is empty (null) gets 0 for it, with its 할인율 as stored, instead of failing the cast.
+    ''' </summary>
+    <Fact>
+    Public Sub ITEMSUB_빈_적립율은_0으로_읽는다()
+        Run("CREATE TABLE itemtab (코드번호 INTEGER, 적립율 DOUBLE, 할인율 DOUBLE)", "INSERT INTO itemtab (코드번호,적립율,할인율) VALUES (17,NULL,5)")
+        Dim conn As Object = Activator.CreateInstance(GetType(ItemUT).Assembly.GetType("System.Data.OleDb.OleDbConnection"), ProgramStart.Database)
+        Try
+            Assert.Equal({0D, 5D}, ItemUT.ITEMSUB(conn, 17))
+        Finally
+            conn.Dispose()
+            Run("DROP TABLE itemtab")
+        End Try
+    End Sub
+
 End Class
