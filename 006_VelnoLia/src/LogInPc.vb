@@ -304,7 +304,7 @@ Public Class LogInPc
             For i = 0 To Me.lstItem.RowCount - 1
                 ' Read before the tick test, so after the loop sz holds the last grid row's value
                 ' even when that row was not ticked; that value is what gets logged.
-                sz = lstItem.Cells(i, 2).Text
+                sz = lstItem.Cells(i, 6).Text
                 If lstItem.Cells(i, 0).Value = True Then
                     ' Removes every t_staff row with this sf_delcase, not only the listed one.
                     cmd.CommandText = "delete from t_staff where sf_delcase = ?"
@@ -390,7 +390,7 @@ Public Class LogInPc
             ' Every listed row is deleted whatever its checkbox; an empty grid runs no delete and
             ' logs an empty value.
             For i = 0 To Me.lstItem.RowCount - 1
-                sz = lstItem.Cells(i, 2).Text
+                sz = lstItem.Cells(i, 6).Text
                 cmd.CommandText = "delete from t_staff where sf_delcase = ?"
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@sf_delcase", sz)
