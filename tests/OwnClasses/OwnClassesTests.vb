@@ -308,4 +308,44 @@ Public Class OwnClassesTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' LogInPc (로그인정보) opened from its menu command as a logged-in user opens it: 확인 stores a
+    ''' ticked waiting staff row as done (sf_display 3), so it leaves the waiting list.
+    ''' </summary>
+    <Fact>
+    Public Sub 로그인정보_확인은_체크한_직원을_대기에서_뺀다()
+        Using cn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
+            cn.Open()
+            Dim cmd = cn.CreateCommand
+            cmd.CommandText = "INSERT INTO t_staff (sf_delcase, sf_id, logdate, sf_time, sf_display, bc_phone) VALUES ('K1', 'jung', 'PC2026-12-18 11:00', '', 9, '010-5555')"
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim id As String = config.xID, level As String = config.xPassLevel
+        Dim layout As Decimal = util.cfg숫자("FORM")
+        config.xID = "MENU"
+        config.xPassLevel = New String("1"c, 400)
+        util.cfg("FORM", 1)
+        Try
+            menuGO.F폼실행("LogInPc", "LogInPc")
+            Application.DoEvents()
+            Dim f As LogInPc = Application.OpenForms.OfType(Of LogInPc)().Single()
+            For i As Integer = 0 To f.lstItem.RowCount - 1
+                f.lstItem.Cells(i, 0).Value = (f.lstItem.Cells(i, 2).Text = "jung")
+            Next
+            Find(Of Button)(f, "bt확인").PerformClick()
+            Application.DoEvents()
+            Assert.False(f.Visible)
+        Finally
+            util.cfg("FORM", layout)
+            config.xID = id
+            config.xPassLevel = level
+        End Try
+        Using cn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
+            cn.Open()
+            Dim cmd = cn.CreateCommand
+            cmd.CommandText = "SELECT sf_display FROM t_staff WHERE sf_delcase = 'K1'"
+            Assert.Equal(3, CInt(cmd.ExecuteScalar()))
+        End Using
+    End Sub
+
 End Class
