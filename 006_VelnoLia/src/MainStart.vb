@@ -481,7 +481,7 @@ Friend Class MainStart
                 Dim ls_컬럼 As New ArrayList
                 Dim 키table As New DataTable
                 키table = connSQL.GetOleDbSchemaTable(OleDbSchemaGuid.Primary_Keys, Nothing)
-                키table.DefaultView.Sort = "TABLE_NAME, PK_NAME"
+                키table.DefaultView.Sort = "TABLE_NAME"
                 For i = 0 To 키table.Rows.Count - 1
                     ls_컬럼.Add(키table.Rows(i)(2))
                 Next i
@@ -514,7 +514,7 @@ Friend Class MainStart
                     Encoded2 = Convert.ToBase64String(encodedTextBytes)
 
                     Encoded = "<CLOUD_TOKEN>"
-                    Process.Start("http://www.vendor.example/updates/cloud.asp", Encoded & "?공급자=" & encodedText & "&테이블=" & Encoded2)
+                    Process.Start("http://www.vendor.example/updates/cloud.asp" & Encoded & "?공급자=" & Uri.EscapeDataString(encodedText) & "&테이블=" & Uri.EscapeDataString(Encoded2))
                 End If
 
 
