@@ -127,4 +127,25 @@ Public Class SlipVatMemberTests
             ProgramStart.Done(f)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Rebuilding one item's receivable rows (MainUt.MISUCHECK with an eight-character code) deletes the MISU rows of
+    ''' its five-character prefix and copies them back from JAN, so a sibling code of the same prefix keeps its row.
+    ''' </summary>
+    <Fact>
+    Public Sub MISUCHECK_품목재작성은_같은_앞자리의_다른_품목을_남긴다()
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE JAN (품목코드 VARCHAR(10), 금액합 DOUBLE)")
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE MISU (품목코드 VARCHAR(10), 금액합 DOUBLE)")
+        Try
+            ProgramStart.Run(config.ConnStr, "INSERT INTO JAN (품목코드, 금액합) VALUES ('18101001', 100)")
+            ProgramStart.Run(config.ConnStr, "INSERT INTO JAN (품목코드, 금액합) VALUES ('18101002', 200)")
+            ProgramStart.Run(config.ConnStr, "INSERT INTO MISU (품목코드, 금액합) VALUES ('18101002', 200)")
+            Assert.True(MainUt.MISUCHECK("", "18101001", Nothing))
+            Assert.Equal(2, CInt(ProgramStart.Run(config.ConnStr, "SELECT COUNT(*) FROM MISU")))
+            Assert.Equal(200.0, CDbl(ProgramStart.Run(config.ConnStr, "SELECT 금액합 FROM MISU WHERE 품목코드 = '18101002'")))
+        Finally
+            ProgramStart.Run(config.ConnStr, "DROP TABLE JAN")
+            ProgramStart.Run(config.ConnStr, "DROP TABLE MISU")
+        End Try
+    End Sub
 End Class
