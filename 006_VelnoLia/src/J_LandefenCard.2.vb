@@ -294,7 +294,7 @@ Partial Public Class J_LandefenCard
     Private Sub zkv(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn카드등록.Click
         Dim mdbName As String
         Dim 재조립 As Boolean
-        If Not zz_Running Then
+        If zz_Running Then
             Dim exePath As String = zkh & "\" & "JnDRdll.exe"
             Dim prcExeImg As Process = Nothing
             Dim prcName As Process() = Process.GetProcessesByName("JnDRdll")
