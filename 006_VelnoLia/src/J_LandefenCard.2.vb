@@ -315,9 +315,7 @@ Partial Public Class J_LandefenCard
                 System.IO.Directory.CreateDirectory(zkh & "\")
             End If
             mdbName = "flashuser.mdb"
-            ' A relative file name resolves against the process's current directory, which is why
-            ' the message tells the user to move to the download folder.
-            If Not File.Exists(mdbName) Then
+            If Not File.Exists(zkh & "\" & mdbName) Then
                 '없으면 그냥 종료 해야되요
                 MsgBox("프로그램이 다운로드 된 폴더로 이동 후 수행 하십시요" & vbCrLf & _
                 "또는" & vbCrLf & _
