@@ -101,4 +101,23 @@ Public Class Open2Tests
         o.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' J_Setting opened before its cut-off rule and its search flags are stored: Load reaches its end with today's date
+    ''' in the picker, and it reads the default flags (the fifth one is "Y") as all ticked.
+    ''' </summary>
+    <Fact>
+    Public Sub 미래전표설정_처음_열면_오늘과_모든_항목이_선택된다()
+        util.cfg("FK", "")
+        util.cfg("FK2", "")
+        Dim s As J_Setting = CType(Open(New J_Setting), J_Setting)
+        Try
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal(Date.Today, s.dt가수금.Value.Date)
+            Assert.True(s.chk적요.Checked)
+            Assert.Equal("전체취소", s.btn전체선택.Text)
+        Finally
+            Done(s)
+        End Try
+    End Sub
+
 End Class
