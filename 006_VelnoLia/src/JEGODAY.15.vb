@@ -366,8 +366,6 @@ Partial Public Class JEGODAY
 YOUNGSIL2:
             Next i
 
-            myReader.Close()
-            cn.Close()
             Finally
                 If myReader IsNot Nothing Then myReader.Close()
                 cn.Close()

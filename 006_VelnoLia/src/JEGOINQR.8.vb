@@ -72,7 +72,6 @@ Partial Public Class JEGOINQR
                 MainUt.F작업로그기록(cn, int_품목코드 & " : " & msg품목명, "", False, "", 0, "")
 
             End If
-            cn.Close()
             Finally
                 If dr IsNot Nothing Then dr.Close()
                 cn.Close()

@@ -65,7 +65,7 @@ Partial Public Class J_CustTeltaDex1906
                                 ' stays empty.
                                 If fpS.Cells(dixx, aapd.pos(StringPool.Get(2260564), True, True)).Text = StringPool.Get(2260576) Then dans = StringPool.Get(2260588) Else dans = ""
                                 FGU2 = New XBROW("입력모드", False, fpS.Cells(dixx, a3).Text, dans)
-                                If FGU2.ShowDialog() <> Windows.Forms.DialogResult.OK Then config.cfgFGURCODE = fgu : Exit Sub
+                                If FGU2.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
                             Finally
                                 config.cfgFGURCODE = fgu
                             End Try

@@ -307,7 +307,7 @@ Function WOLGEMAGAM(ByVal ParaConn As OleDb.OleDbConnection, ByVal p날짜지정
         ' if it leaves DialogResult set to OK.
         Dim isOK As Boolean = (dlg.DialogResult = Windows.Forms.DialogResult.OK)
         dlg.Dispose()
-        If isOK Then Return True Else Return False
+        Return isOK
     Else : dlg.Dispose() : Return True
     End If
 End Function
