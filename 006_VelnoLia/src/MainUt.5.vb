@@ -21,12 +21,13 @@ Function F공지문자발송(ByVal a전화번호 As String(), ByVal c전달내�
 
         cmdSms9 = conn_Sms.CreateCommand()
         cmdSms9.CommandTimeout = 1000
-        cmdSms9.Parameters.Add("DEST_PHONE", OleDbType.VarChar, 20)
-        cmdSms9.Parameters.Add("SEND_PHONE", OleDbType.VarChar, 20)
+        cmdSms9.Parameters.Add("NAME", OleDbType.VarChar)
         cmdSms9.Parameters.Add("MSG_BODY", OleDbType.VarChar, 160)
+        cmdSms9.Parameters.Add("SEND_PHONE", OleDbType.VarChar, 20)
+        cmdSms9.Parameters.Add("DEST_PHONE", OleDbType.VarChar, 20)
         cmdSms9.Parameters.Add("ASP_UNDEFINED2", OleDbType.VarChar, 160)
-        cmdSms9.Parameters.Add("ASP_UNDEFINED4", OleDbType.VarChar, 160)
         cmdSms9.Parameters.Add("ASP_UNDEFINED", OleDbType.VarChar, 160)
+        cmdSms9.Parameters.Add("ASP_UNDEFINED4", OleDbType.VarChar, 160)
         cmdSms9.Parameters.Add("ASP_UNDEFINED1", OleDbType.VarChar, 160)
         cmdSms9.Parameters.Add("ASP_UNDEFINED6", OleDbType.VarChar, 160)
         cmdSms9.Parameters.Add("ASP_UNDEFINED7", OleDbType.VarChar, 160)
@@ -34,6 +35,7 @@ Function F공지문자발송(ByVal a전화번호 As String(), ByVal c전달내�
 
         For i = 0 To a전화번호.Length - 1
             If a전화번호(i).Trim.Length >= 10 Then  '오류전화번호 제거 20140213
+                cmdSms9.Parameters("NAME").Value = ""
                 cmdSms9.Parameters("DEST_PHONE").Value = a전화번호(i)
                 cmdSms9.Parameters("SEND_PHONE").Value = TR_CALLBACK
                 cmdSms9.Parameters("MSG_BODY").Value = c전달내용
@@ -93,7 +95,9 @@ Function F공지문자발송(ByVal a전화번호 As String(), ByVal c전달내�
     cmdL9.Parameters.Add("SMS_TEXT", OleDbType.VarChar, 2000)
 
     cmdL9.Parameters.Add("ASP_UNDEFINED2", OleDbType.VarChar, 32)
+    cmdL9.Parameters.Add("ASP_UNDEFINED3", OleDbType.VarChar)
     cmdL9.Parameters.Add("ASP_UNDEFINED4", OleDbType.VarChar, 32)
+    cmdL9.Parameters.Add("ASP_UNDEFINED5", OleDbType.VarChar)
     cmdL9.Parameters.Add("ASP_UNDEFINED", OleDbType.VarChar, 32)
     cmdL9.Parameters.Add("ASP_UNDEFINED6", OleDbType.VarChar, 20)
 
@@ -106,7 +110,9 @@ Function F공지문자발송(ByVal a전화번호 As String(), ByVal c전달내�
             cmdL9.Parameters("SMS_TEXT").Value = c전달내용
 
             cmdL9.Parameters("ASP_UNDEFINED2").Value = c수신처메모
+            cmdL9.Parameters("ASP_UNDEFINED3").Value = ""
             cmdL9.Parameters("ASP_UNDEFINED4").Value = c비고사항메모
+            cmdL9.Parameters("ASP_UNDEFINED5").Value = ""
             cmdL9.Parameters("ASP_UNDEFINED").Value = config.xCPU
             cmdL9.Parameters("ASP_UNDEFINED6").Value = "99"             '----후불제 99 구분임. 20170731
 
@@ -128,6 +134,7 @@ Function F공지문자발송(ByVal a전화번호 As String(), ByVal c전달내�
                 cmdL9.CommandText = "Select count(*) from SC_TRAN where id=" & m이전건수
                 m이후건수 = cmdL9.ExecuteScalar()
             Catch ex As Exception
+                conn_L.Close()
                 MsgBox(ex.Message)
                 Return -1
             End Try
