@@ -246,15 +246,16 @@ Partial Module MainUt
 
                     Dim conn As OleDb.OleDbConnection = New OleDb.OleDbConnection(newConn)
 
-                    ' Opening the connection and running the query are not wrapped in a Try, so a
+                    ' Opening the connection and running the query have no Catch, so a
                     ' bad folder setting throws out of the loop and the remaining folders are not
                     ' processed.
+                    Try
                     conn.Open()
                     Dim cmd As OleDb.OleDbCommand = conn.CreateCommand
                     cmd.CommandTimeout = 1000
                     ' The current user's ID and password must exist in that database's SI_USER
                     ' table for the folder to be added.
-                    Dim strQuery As String = "SELECT * FROM SI_USER WHERE ID = ? and 패스워드는 = ? "
+                    Dim strQuery As String = "SELECT * FROM SI_USER WHERE ID = ? and 패스워드 = ? "
                     cmd.CommandText = strQuery
                     cmd.Parameters.AddWithValue("ID", If(xID, ""))
                     cmd.Parameters.AddWithValue("패스워드", If(x패스워드, ""))
@@ -282,6 +283,9 @@ Partial Module MainUt
                         ' example, i = 3 gives "가상적용03".
                         SIGN("가상적용" & STRZERO(i, 2) & "에 설정하고자 하는 아이디가 없습니다-" & sDrStudy, 2, "멀티커넥션 접속처변경", True, False, True)
                     End If
+                    Finally
+                        conn.Close()
+                    End Try
                 End If
             End If
         Next i
