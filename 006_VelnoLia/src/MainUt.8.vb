@@ -114,6 +114,7 @@ Partial Module MainUt
                     IO.File.Delete(config.XDIR & c파일)
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                    Return False
                 End Try
                 bWork = True
             End If
