@@ -461,6 +461,8 @@ As Boolean
 
         oDb.Open()
 
+        Try
+
 
         Dim dt As DataTable
 
@@ -651,7 +653,9 @@ As Boolean
 
         End With
 
-        oDb.Close()
+        Finally
+            oDb.Close()
+        End Try
 
     End Sub
 
