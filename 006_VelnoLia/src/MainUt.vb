@@ -158,7 +158,7 @@ Partial Module MainUt
         Dim Email = util.cfg팩스("water", "email", "", "")
         ' Both config values are URL-encoded so that characters such as & or spaces cannot break
         ' the query string.
-        Dim str = "https://www.efax4810.co.kr/?toEmail=" + System.Web.HttpUtility.UrlEncode(Sendkey) + "&password=" + System.Web.HttpUtility.UrlEncode(Email)
+        Dim str = "https://www.efax4810.co.kr/?toEmail=" + System.Web.HttpUtility.UrlEncode(Email) + "&password=" + System.Web.HttpUtility.UrlEncode(Sendkey)
         Process.Start("chrome.exe", str)
     End Sub
     Sub F최근이메일발송내역조회()
