@@ -129,8 +129,8 @@ Partial Friend Class MegaLock_LED_test
 
     ''' <summary>
     ''' Direct command path that leaves the buttons and labels untouched. A reset ignores every
-    ''' other argument. The colour word sets iRow and the port iRow + 1, so "적" drives port 1 and
-    ''' "음" port 4; an unknown word keeps the previous iRow.
+    ''' other argument. The colour word sets iRow and the port iRow + 1, so "음" drives port 1 and
+    ''' "녹" port 4; an unknown word keeps the previous iRow.
     ''' </summary>
     Public Sub WORK(ByVal c음적황녹 As String, ByVal OnOffBlink As String, ByVal OnTime As Integer, ByVal OffTime As Integer, ByVal isReset As Boolean)
         If isReset = True Then
@@ -140,13 +140,13 @@ Partial Friend Class MegaLock_LED_test
 
         Select Case c음적황녹
             Case "적"
-                iRow = 0
-            Case "황"
                 iRow = 1
-            Case "녹"
+            Case "황"
                 iRow = 2
-            Case "음"
+            Case "녹"
                 iRow = 3
+            Case "음"
+                iRow = 0
         End Select
 
         Select Case OnOffBlink
@@ -174,8 +174,9 @@ Partial Friend Class MegaLock_LED_test
         F모두끄기()
     End Sub
     ''' <summary>
-    ''' Clears every button highlight, sets all three labels to "OFF", resets the device and stops
-    ''' the repeating buzzer; the following tm1sec steps see "OFF" and keep the lamps switched off.
+    ''' Clears every button highlight, sets all three labels to "OFF", stops the auto blink alarms (which marks the red and yellow OFF buttons),
+    ''' resets the device and stops the repeating buzzer; the following tm1sec steps see "OFF" and
+    ''' keep the lamps switched off.
     ''' </summary>
     Public Sub F모두끄기()
         For i = 0 To btnA_ON.Length - 1
@@ -187,6 +188,8 @@ Partial Friend Class MegaLock_LED_test
             Lable_CMD3(0) = "OFF"
         Next
 
+        F자동Blink적(False, 0, 0, 0)
+        F자동Blink황(False, 0, 0, 0)
         usbStatus = usb_io_reset(iDevice)
         F부저지연작동(False, True, 5000)
     End Sub
