@@ -293,6 +293,9 @@ Partial Public Class MemberGtNew
         agtw.Fill(agtv)
         If agtv.Rows.Count = 0 Then
             MsgBox(MUV("aZdOPv3p/ODet9xsPf3hOFt8HN4vDGLVs7waOenokPlhKF7ysoIva18a"), MsgBoxStyle.Critical, Nothing)
+            Me.Cursor = Cursors.Default
+            Me.DialogResult = DialogResult.Cancel : Me.Close()
+            Exit Sub
         Else
             With agtv.Rows(0)
                 ' Each value is cut with util.drLEFT to a fixed length before storing, for example
