@@ -77,8 +77,9 @@ Partial Public Class MemberGtNew
                 Case "VelnoLia.TextBox, Text: 팩스, has no lines: []"
                     tb이메일.Focus()
                 Case "VelnoLia.TextBox, Text: 이메일, has no lines: []"
-                    이메일체크()
-                    tb가족수.Focus()
+                    If 이메일체크() Then
+                        tb가족수.Focus()
+                    End If
                 Case "VelnoLia.TextBox, Text: 가족, has no lines: []"
                     tb자녀수.Focus()
                 Case "VelnoLia.TextBox, Text: 자녀수, has no lines: []"
