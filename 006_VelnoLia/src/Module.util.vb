@@ -189,10 +189,12 @@ Partial Module util
         Next
         If is한개숫자 Then Return drVAL(C연산, True)  ' 옵션일 경우 부호가 옵션일 수 있다
 
-        ' The running total starts from drVAL of the text after the sign. Each operator found is
+        ' The running total starts from drVAL of the text after the sign, negated for a leading
+        ' minus. Each operator found is
         ' then applied to drVAL of everything after it. So "2+3*4" gives (2+3)*4 = 20, provided
         ' drVAL reads the number at the front of its text.
         NNN = drVAL(nSTR, False)
+        If is첫부호 Then NNN = NNN * -1
         For I = 1 To nSTR.Length - 1
             i부호 = SUBS(nSTR, I, 1)
             i숫자 = Array.IndexOf(C숫자, i부호)
@@ -221,7 +223,6 @@ Partial Module util
 
         Next
 
-        If is첫부호 Then Return NNN * -1
         Return NNN
 
     End Function
@@ -364,7 +365,7 @@ Partial Module util
             Else
                 '101010000
                 If ((char_i - 1) Mod 4 = 0) Then '1억,1조,'''' and next=+1-0000:  To dew 0+0+0+0+0 remove
-                    If StrNum.Length <= 8 Then myHanNum = myHanNum & m_Unit((char_i - 1) \ 4) ' 1억 하나가 0000 0000 면 --> [1]억으로 표시
+                    If StrNum.Length <= 8 Then myHanNum = myHanNum & m_Unit((char_i - 1) \ 4) : hangle_pi_char = False ' 1억 하나가 0000 0000 면 --> [1]억으로 표시
                 End If
                 If char_i Mod 4 = 0 Then   ' 1만 0000만 --> 1만
                     If hangle_pi_char Then myHanNum = myHanNum & m_Unit(char_i \ 4) : hangle_pi_char = False
@@ -424,13 +425,16 @@ Partial Module util
         myPicPath = "myPicture.Bmp"
 
         Fs = New System.IO.FileStream(myPicPath, IO.FileMode.Open)
+        Try
 
-        ReDim Bp(Fs.Length - 1) ' 전체 길이만큼 배열을 생성합니다.
-        Fs.Read(Bp, 0, Fs.Length) ' Bp 변수를 배열형태로 읽습니다.
+            ReDim Bp(Fs.Length - 1) ' 전체 길이만큼 배열을 생성합니다.
+            Fs.Read(Bp, 0, Fs.Length) ' Bp 변수를 배열형태로 읽습니다.
 
-        Dt.Rows(0).Item("MyPicture") = Bp ' Bp의 데이터를 레코드셋에 추가합니다.
+            Dt.Rows(0).Item("MyPicture") = Bp ' Bp의 데이터를 레코드셋에 추가합니다.
 
-        Fs.Close()
+        Finally
+            Fs.Close()
+        End Try
 
         Adr.Update(Dt)
 
