@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 
 ''' <summary>
-''' Switches the monitor off by sending one message through the user32 SendMessage function from the
+''' Switches the monitor off by posting one message through the user32 PostMessage function from the
 ''' shared Disable method. The class carries no state, so callers use Disable without creating an
 ''' instance. A SendInput import and a matching mouse-input structure are declared alongside it.
 ''' </summary>
@@ -9,9 +9,9 @@ Public Class Monitor
 
     Public Shared Sub Disable()
         Dim intReturn As IntPtr
-        ' SendMessage returns only after the receiving windows have handled the message, so
-        ' Disable blocks until then.
-        intReturn = SendMessage(New IntPtr(&HFFFF), &H112, &HF170, New IntPtr(2))
+        ' PostMessage queues the message and returns at once, so Disable does not wait for the
+        ' receiving windows.
+        PostMessage(New IntPtr(&HFFFF), &H112, &HF170, New IntPtr(2))
     End Sub
 
     Public Shared Sub Enable()
@@ -23,6 +23,10 @@ Public Class Monitor
 
     <DllImport("user32.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
     Private Shared Function SendMessage(ByVal p0 As System.IntPtr, ByVal p1 As UInt32, ByVal p2 As System.IntPtr, ByVal p3 As System.IntPtr) As System.IntPtr
+    End Function
+
+    <DllImport("user32.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
+    Private Shared Function PostMessage(ByVal p0 As System.IntPtr, ByVal p1 As UInt32, ByVal p2 As System.IntPtr, ByVal p3 As System.IntPtr) As Boolean
     End Function
 
     <DllImport("user32.dll", SetLastError:=True)> _
