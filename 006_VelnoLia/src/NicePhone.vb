@@ -14,6 +14,8 @@ Public Class NicePhone
     ''' </summary>
     Dim ARRrd As ArrayList = New ArrayList()
     Dim ARRrd타입 As ArrayList = New ArrayList()
+    ' Entry i holds the config.xl복수공급자 row index shown at combo position i.
+    Dim ARR공급자행 As ArrayList = New ArrayList()
 
     Private Sub bt인증_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt인증.Click
         Dim xindex As Integer = -1
@@ -45,9 +47,9 @@ Public Class NicePhone
         p선택 = xindex
         p선택업무 = ARRrd타입(xindex)
 
-        ' The combo position serves as the row index into config.xl복수공급자, whose columns 1, 0, 2,
+        ' The combo position maps through ARR공급자행 to the row index into config.xl복수공급자, whose columns 1, 0, 2,
         ' 6, 7 and 9 supply registration number, name, representative, phone, fax and mobile.
-        Dim index As Integer = cb복수사용자.SelectedIndex
+        Dim index As Integer = ARR공급자행(cb복수사용자.SelectedIndex)
         Dim vclid As String = config.xl복수공급자(index)(1)
         Dim clnm As String = config.xl복수공급자(index)(0)
         Dim clfnm As String = config.xl복수공급자(index)(2)
@@ -69,12 +71,12 @@ Public Class NicePhone
         Process.Start("iexplore.exe", _
                       "http://voip-setup.example/setting.kt?phone=" & p선택업무 & _
                       "&company=" & config.xCPU.ToUpper & _
-                      "&strCorpNo=" & vclid & _
-                      "&strCorpNm=" & clnm & _
-                      "&strReMaster=" & clfnm & _
-                      "&strAreaCode1=" & tel & _
-                      "&strClientFax1=" & fax & _
-                      "&strReMasterCellno3=" & tel2)
+                      "&strCorpNo=" & System.Web.HttpUtility.UrlEncode(vclid & "", System.Text.Encoding.Default) & _
+                      "&strCorpNm=" & System.Web.HttpUtility.UrlEncode(clnm & "", System.Text.Encoding.Default) & _
+                      "&strReMaster=" & System.Web.HttpUtility.UrlEncode(clfnm & "", System.Text.Encoding.Default) & _
+                      "&strAreaCode1=" & System.Web.HttpUtility.UrlEncode(tel & "", System.Text.Encoding.Default) & _
+                      "&strClientFax1=" & System.Web.HttpUtility.UrlEncode(fax & "", System.Text.Encoding.Default) & _
+                      "&strReMasterCellno3=" & System.Web.HttpUtility.UrlEncode(tel2 & "", System.Text.Encoding.Default))
 
         ' On success the form returns OK with p선택 and p선택업무 already set.
         Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -108,6 +110,7 @@ Public Class NicePhone
         For i As Integer = 0 To config.xl복수공급자.Count - 1
             If config.xl복수공급자(i)(0).Trim <> "" Then
                 cb복수사용자.Items.Add(config.xl복수공급자(i)(1) & " " & config.xl복수공급자(i)(0))
+                ARR공급자행.Add(i)
             End If
         Next
         ' The first entry is shown as the default pick.
