@@ -78,6 +78,7 @@ Public Class NOW_GRAPH
 
         Me.cMAINTIT = cMAINTIT
         Me.cSTR1 = cSTR1
+        Me.RECC = RECC
         Me.pBar.Maximum = RECC
     End Sub
 
@@ -101,7 +102,11 @@ Public Class NOW_GRAPH
         Me.lbTime.Text = util.ToTIME(util.ToSECOND(Now) - Me.nSTART, False)
         ' Percent is RECN over Maximum times 100, rounded to zero places by util.ROUND; for
         ' example 50 of 200 shows 25.
-        Me.lbPercent.Text = CStr(util.ROUND(CDec(Me.RECN / Me.pBar.Maximum * 100), 0)) & ""
+        If Me.pBar.Maximum > 0 Then
+            Me.lbPercent.Text = CStr(util.ROUND(CDec(Me.RECN / Me.pBar.Maximum * 100), 0)) & ""
+        Else
+            Me.lbPercent.Text = "0"
+        End If
         Me.pBar.Value = Me.RECN
     End Sub
 
@@ -210,6 +215,7 @@ Public Class OwnerPrintDocument
         ' The doctor heading sits at Y+235, just above the second grid at Y+250.
         e.Graphics.DrawString(Me.DoctorTitle, Me.PrinterFont, Brush, DrawRect2)
         e.Graphics.DrawString("", Me.PrinterFont, Brush, DrawRect3)
+        Brush.Dispose()
 
     End Sub
 
