@@ -49,7 +49,7 @@ Partial Public Class frmDM
         ' against it on close.
         pdg = cfgRead(pdd, pde, "")
         If (pdg = "") Then pdg = pde
-        ck전자계산서발행건제외.Checked = BooIF(SUBS(pdg, 1, 1) = "데이터상", True, False)
+        ck전자계산서발행건제외.Checked = BooIF(pdg = "데이터상", True, False)
 
         pdr = New fp유틸(Me.fp)
         pds = New fp유틸(Me.Fp2)
@@ -141,7 +141,6 @@ Partial Public Class frmDM
 
         ' Column widths are applied only after fp정의 has built fpS's columns.
         F폭디자인(fpS, pcu, pcw, pct)
-        F폭디자인(Fp거래S, pcs, pcv, pcr)
 
         pdt = New fp유틸(Me.Fp거래)
 
@@ -159,6 +158,7 @@ Partial Public Class frmDM
         pdt.spEXTEND = New String(,) {}
 
         pdt.fp정의()
+        F폭디자인(Fp거래S, pcs, pcv, pcr)
 
         Fp거래S.Columns(0).CellType = z
         Fp거래S.Rows.Default.Resizable = False
@@ -388,6 +388,8 @@ Partial Public Class frmDM
         ' ShowDialog blocks until the preview closes. After that, the captions are renumbered with
         ' the (사용불가) marker, in the same order pdy uses.
         ff.ShowDialog()
+        ff.Dispose()
+        ft.Dispose()
         Dim y As Integer, x As Integer, z As Integer
         For y = 1 To Fp전체여백S.RowCount - 1
             For x = 1 To Fp전체여백S.ColumnCount - 1
