@@ -202,6 +202,7 @@ Public Class PANIL2
         Dim 전표구분 As Integer
         Dim n행 As Integer
         Dim n순서 As Integer
+        Dim n첫행 As Integer
         Dim 월매출송금 As Decimal
         Dim 일전표금액 As Decimal
         Dim 생성금액 As Decimal
@@ -275,6 +276,7 @@ Public Class PANIL2
         End If
 
         CONN = New System.Data.OleDb.OleDbConnection(ConnStr)
+        Try
         CONN.Open()
         s = GetString(2911442)
 
@@ -365,7 +367,7 @@ Public Class PANIL2
 
                 If found전표 > -1 Or found매출 > -1 Then
                     n전산입금 = n전산입금 + 금액
-                    arrCurINCNT(found추가) = arrCurINCNT(found추가) + 수량
+                    If found추가 > -1 Then arrCurINCNT(found추가) = arrCurINCNT(found추가) + 수량
                 End If
             Next
 
@@ -594,6 +596,7 @@ Public Class PANIL2
                 A_Style.SortRows(0, A_Style.RowCount, A_SORT)
 
 
+                n첫행 = Me.HANDLE_PRINT.fpS.RowCount
                 For v추가 = 0 To A_Style.RowCount - 1
                     If ck거래0제외.Checked Then
                         ok거래0제외 = Not drVAL(A_Style.Cells(v추가, 2).Text, True) = 0 Or Not drVAL(A_Style.Cells(v추가, 4).Text, True) = 0
@@ -608,7 +611,7 @@ Public Class PANIL2
                         Else
                             일전표금액 += (drVAL(A_Style.Cells(v추가, 4).Text, True) * -1) + drVAL(A_Style.Cells(v추가, 5).Text, True)
                         End If
-                        If v추가 = 0 Then
+                        If n행 = n첫행 Then
                             If ck품목집계_장미.Checked = True Then
                                 Me.HANDLE_PRINT.fpS.Cells(n행, Me.HANDLE_PRINT.pos(GetString(2913430), True)).Text = DT순번이름.Rows(n추가)(GetString(2913440)) + GetString(2913452) + DT순번이름.Rows(n추가)(GetString(2913458)) + GetString(2913472)
                             Else
@@ -782,6 +785,9 @@ Public Class PANIL2
 
 
         Me.lwh완료 = True
+        Finally
+            CONN.Close()
+        End Try
     End Sub
 
     Private Sub tb거래처시작범위_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
