@@ -451,6 +451,7 @@ Public Class PARTEDIT
             Next
 
         End If
+        Conn.Close()
 
         lb대분류부분.Text = "대분류코드(" & lst대분류부분.Items.Count & "건)"
         lb품목부분.Text = "품목코드(" & lst품목부분.Items.Count & "건)"
@@ -552,8 +553,9 @@ Public Class PARTEDIT
             Exit Sub
         End If
 
-        ' The group is taken from the current selection, not from PartCode.
+        ' The group is taken from the current selection, or from PartCode when nothing is selected.
         Dim a소속CODE As Integer = CInt(drVAL(lst대대분류.Items(V_IDX).SubItems(1).Text, True))
+        If lst대대분류.SelectedIndices.Count = 0 Then a소속CODE = PartCode
         Dim Conn As New System.Data.OleDb.OleDbConnection(ConnStr)
         Dim aTable As New DataTable
 
@@ -788,14 +790,14 @@ Public Class PARTEDIT
             config.cfgFPART = "T"
 
             ' ReDim without Preserve clears the array. The count check then fills only slots 1 to
-            ' max임시선택 − 1, so with a maximum of 10 at most nine checked codes are kept.
+            ' max임시선택, so with a maximum of 10 at most ten checked codes are kept.
             ReDim config.PARTARR임시선택(config.max임시선택)
             vCount = 0
 
             For vLoop = 0 To lstPart.Items.Count - 1
                 If lstPart.Items(vLoop).Checked = True Then
                     vCount = vCount + 1
-                    If vCount < config.max임시선택 Then
+                    If vCount <= config.max임시선택 Then
                         config.PARTARR임시선택(vCount) = CInt(lstPart.Items(vLoop).SubItems(1).Text)
                     End If
                 End If
@@ -972,6 +974,7 @@ Public Class PARTEDIT
         End If
 
         Dim a소속CODE As Integer = CInt(drVAL(lst대대분류.Items(V_IDX).SubItems(1).Text, True))
+        If lst대대분류.SelectedIndices.Count = 0 Then a소속CODE = PartCode
         Dim Conn As New System.Data.OleDb.OleDbConnection(ConnStr)
         Dim aTable As New DataTable
 
@@ -1015,9 +1018,8 @@ Public Class PARTEDIT
 
         Next
 
-        ' FXITEM is assigned only when there are items past the hundredth. Otherwise the adapter
-        ' path leaves the column as it was loaded.
-        If strItem.Length > 0 Then aTable.Rows(0).Item("FXITEM") = drLEFT(strItem, strItem.Length - 1)
+        ' FXITEM holds the items past the hundredth, and is cleared when there are none.
+        If strItem.Length > 0 Then aTable.Rows(0).Item("FXITEM") = drLEFT(strItem, strItem.Length - 1) Else aTable.Rows(0).Item("FXITEM") = ""
 
         ' When XDB is not 0, columns 51–150 are written one by one, followed by FXITEM set from
         ' strItem as built.
