@@ -272,6 +272,8 @@ Public Class PAYROLL
                 If util.cfg숫자(mf환경파일, "COMUL_SHOW", "") = 0 Then f출력.MdiParent = config.n메인폼
                 f출력.Show()
             Else
+                config.al독립폼.RemoveAt(config.al독립폼.Count - 1)
+                f출력.Dispose()
                 MsgBox("출력대상 자료가 없습니다", 0 + 0 + 0, Nothing)
                 Exit Sub
             End If
@@ -365,6 +367,8 @@ Public Class PAYROLL
                 f출력.Show()
 
             Else
+                config.al독립폼.RemoveAt(config.al독립폼.Count - 1)
+                f출력.Dispose()
                 MsgBox("출력대상 자료가 없습니다", 0 + 0 + 0, Nothing)
                 Exit Sub
             End If
