@@ -370,6 +370,7 @@ Partial Public Class PDA
 
 		v1 = ""
 		Rapi1.GetDeviceSystemInfo(ssi)
+		Rapi1.GetDeviceVersion(mi)
 		Rapi1.GetDeviceSystemPowerStatus(dbsp)
 		Rapi1.GetDeviceMemoryStatus(msm)
 

@@ -87,6 +87,10 @@ Namespace OpenNETCF.Desktop.Communication
             Throw NoDevice()
         End Sub
 
+        Public Sub GetDeviceVersion(ByRef VersionInfo As OSVERSIONINFO)
+            Throw NoDevice()
+        End Sub
+
         Public Sub GetDeviceSystemPowerStatus(ByRef PowerStatus As SYSTEM_POWER_STATUS_EX)
             Throw NoDevice()
         End Sub
