@@ -22,7 +22,7 @@ Partial Public Class PDA
         S = S & util.STRZERO(CDec(cb지점.SelectedIndex), 3)
         S = S & util.STRZERO(CDec(cb사원.SelectedIndex), 3)
         S = S & util.StrIF(rd지점.Checked, "1", "2")
-        S = S & util.StrIF(ck관리코드필요.Checked, "0", "1")
+        S = S & util.StrIF(ck관리코드필요.Checked, "1", "0")
         S = S & util.STRZERO(CDec(cb거래처정렬.SelectedIndex), 2)
         S = S & util.STRZERO(CDec(cb사원정렬.SelectedIndex), 2)
         S = S & util.STRZERO(CDec(cb품목정렬.SelectedIndex), 2)
@@ -303,7 +303,7 @@ Partial Public Class PDA
             Dim DEVICE_DIR_ROOT As String = airj.GetDeviceSystemFolderPath(SystemFolders.Programs)
             If airj.DeviceFileExists(DEVICE_DIR_ROOT + "\도알못넷 PDA.lnk") Then
                 airj.DeleteDeviceFile(DEVICE_DIR_ROOT + "\도알못넷 PDA.lnk")
-                airj.CreateDeviceShortcut(DEVICE_DIR_ROOT + "\도알못넷 PDA.lnk", "\Program Files\My Documents" &
+                airj.CreateDeviceShortcut(DEVICE_DIR_ROOT + "\도알못넷 PDA.lnk",
                             airy + "\drNewPDA.exe")
             End If
 
@@ -369,7 +369,7 @@ Partial Public Class PDA
             If ss = 0 Then
                 r_str = "\My Documents"
             Else
-                r_str = cbPDA설치폴더.Text
+                r_str = cbPDA설치폴더.Text.Substring(3)
             End If
 
             Dim isExist As Boolean = airj.DeviceFileExists(r_str)
