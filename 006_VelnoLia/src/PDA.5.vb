@@ -84,7 +84,8 @@ Partial Public Class PDA
             End With
             GoTo 다음마결
 다음전표:
-            If MsgBox("날짜 확인요망", MsgBoxStyle.Critical, dt.DefaultView.Item(inx).Item("고객CODE")) = MsgBoxResult.No Then
+            If MsgBox("날짜 확인요망", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo, dt.DefaultView.Item(inx).Item("고객CODE")) = MsgBoxResult.No Then
+                Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
 다음마결:
@@ -103,6 +104,7 @@ Partial Public Class PDA
                     End Try
                 End If
             End If
+            Me.Cursor = Cursors.Arrow
             aisc = True
             Exit Sub
         End If
@@ -155,6 +157,7 @@ Partial Public Class PDA
 
             For iy As Integer = 0 To dt.DefaultView.Count - 1
                 With dt.DefaultView.Item(iy)
+                    If CTOD(.Item("집계일")).Year > x가상시계.Year Then Continue For
                     Dim isb2% = .Item("구분")
                     Dim i계정% = .Item("계정")
                     Dim i단가% = .Item("단가")
@@ -250,7 +253,8 @@ Partial Public Class PDA
 
         ' Answering Yes only deletes both device files; the ledger printout below runs whatever
         ' the answer.
-        If MsgBox("PDA 입력 " & siCount & "건이 변환 되었습니다" & vbCrLf & ijc(0) & " ~ " & dt.Rows.Count & vbCrLf & " 분개장을 인쇄 하시겠습니까" & vbCrLf & "원장을 출력하려면 정답유지", MsgBoxStyle.YesNo, "PDA 전표변환") = MsgBoxResult.Yes Then
+        ijc.Sort()
+        If MsgBox("PDA 입력 " & aijArray.Count & "건이 변환 되었습니다" & vbCrLf & ijc(0) & " ~ " & ijc(ijc.Count - 1) & vbCrLf & " 분개장을 인쇄 하시겠습니까" & vbCrLf & "원장을 출력하려면 정답유지", MsgBoxStyle.YesNo, "PDA 전표변환") = MsgBoxResult.Yes Then
             Try
                 airj.DeleteDeviceFile(aisf)
                 airj.DeleteDeviceFile(STRT(aisf, "\", ""))
