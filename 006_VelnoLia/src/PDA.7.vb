@@ -234,6 +234,7 @@ Partial Public Class PDA
         End If
 
         MDB.Open()
+        Try
         dataAdapter = New OleDb.OleDbDataAdapter(WS사원, MDB)
         DT1 = New DataTable
         dataAdapter.Fill(DT1)
@@ -595,16 +596,16 @@ Partial Public Class PDA
             aisa = 0
             aisa = aisa + 1
             aisb = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977142)
-            Dim XW2 As New XmlTextWriter(config.XDIR & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977172), Nothing)
-            DS1.WriteXml(XW2, XmlWriteMode.WriteSchema)
-            XW2.Close()
+            Using XW2 As New XmlTextWriter(config.XDIR & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977172), Nothing)
+                DS1.WriteXml(XW2, XmlWriteMode.WriteSchema)
+            End Using
             airj.CopyFileToDevice(config.XDIR & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977194), TOPWINDOW & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977216), True)
 
             aisa = aisa + 1
             aisb = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977238)
-            Dim XW1 As New XmlTextWriter(config.XDIR & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977268), Nothing)
-            DSE.WriteXml(XW1, XmlWriteMode.WriteSchema)
-            XW1.Close()
+            Using XW1 As New XmlTextWriter(config.XDIR & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977268), Nothing)
+                DSE.WriteXml(XW1, XmlWriteMode.WriteSchema)
+            End Using
             airj.CopyFileToDevice(config.XDIR & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977292), TOPWINDOW & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977316), True)
 
             aisc = True
@@ -616,6 +617,8 @@ Partial Public Class PDA
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2977498))
         End Try
-        MDB.Close()
+        Finally
+            MDB.Close()
+        End Try
     End Sub
 End Class
