@@ -49,6 +49,7 @@ Partial Public Class PDA
     '거래내역 
     '거래처에 대한 단가 변경 정보 (거래처전표에 사용) 
     con.Open()
+    Try
     airn = New DataTable
     Dim kj As Integer
     Dim fds As String
@@ -101,6 +102,8 @@ Partial Public Class PDA
     Next
     If S매출처들 <> "" Then
       S매출처들 = util.SUBS(S매출처들, 1, S매출처들.Length - 1)
+    Else
+      S매출처들 = "NULL"
     End If
 
     '거래처별 매출 내역 
@@ -115,7 +118,7 @@ Partial Public Class PDA
             " AND (거래구분='S' OR 거래구분='C') " & _
             " AND 수량>0 AND 할인액=0 " & _
             "GROUP BY 거래일자, 매출처번호, LEFT(일련번호,9), 일련번호, 상품번호 " & _
-            "ORDER BY 거래일자, 매출처번호, LEFT(일련번호,9), 상품구분, 상품번호"
+            "ORDER BY 거래일자, 매출처번호, LEFT(일련번호,9), 상품번호"
       Else
         fds = "SELECT " & _
             " 매출처번호, LEFT(일련번호,9) AS 전표번호, " & _
@@ -125,14 +128,16 @@ Partial Public Class PDA
             " AND (거래구분='S' OR 거래구분='C') " & _
             " AND 수량>0 AND 할인액=0 " & _
             "GROUP BY 거래일자, 매출처번호, LEFT(일련번호,9), 일련번호, 상품번호 " & _
-            "ORDER BY 거래일자, 매출처번호, LEFT(일련번호,9), 상품구분, 상품번호"
+            "ORDER BY 거래일자, 매출처번호, LEFT(일련번호,9), 상품번호"
       End If
       da = New OleDb.OleDbDataAdapter( _
                 fds, _
                 con)
       da.Fill(airn)
     Next
-    con.Close()
+    Finally
+      con.Close()
+    End Try
     airn.DefaultView.Sort = "거래일자, 매출처번호, 전표번호, 일련번호"
     PBar1.Maximum = aj.Count
     aisa = 0
@@ -142,8 +147,7 @@ Partial Public Class PDA
       aisb = c진행안내서문 & " 매출단가변경[" & vCounter + 1 & "/" & aj.Count & "]"
       aisa = aisa + 1
       airn.DefaultView.RowFilter = "매출처번호 =" & aj.Item(vCounter) & _
-                                    " AND 매출처번호 >0 AND 매출처번호 = " & aj.Item(vCounter) & _
-                                    " AND 거래일자='" & ama.Item(vCounter) & "'"
+                                    " AND 매출처번호 >0 AND 매출처번호 = " & aj.Item(vCounter)
 
       '처리 
       For j = 0 To airn.DefaultView.Count - 1
