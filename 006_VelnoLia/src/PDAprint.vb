@@ -16,11 +16,15 @@ Public Class PDAprint
         Dim da As OleDbDataAdapter
         Dim cadpt As OleDbCommandBuilder
         Dim sqlcmd As String = " Select * from printJun "
+        Try
         cn.Open()
         da = New OleDbDataAdapter(sqlcmd, cn)
-        ' The command builder is what gives the adapter its delete command, so da.Update below can
-        ' remove the printed row.
+        ' The delete command set here lets da.Update below remove the printed row by its date and
+        ' number.
         cadpt = New OleDbCommandBuilder(da)
+        da.DeleteCommand = New OleDbCommand("DELETE FROM printJun WHERE MDate = ? AND MJunNo = ?", cn)
+        da.DeleteCommand.Parameters.Add("MDate", OleDbType.VarWChar, 10, "MDate").SourceVersion = DataRowVersion.Original
+        da.DeleteCommand.Parameters.Add("MJunNo", OleDbType.Integer, 0, "MJunNo").SourceVersion = DataRowVersion.Original
         ds = New DataTable
         da.Fill(ds)
         ' Only the first row is handled per tick. With three rows queued, the queue is emptied
@@ -117,14 +121,18 @@ Public Class PDAprint
                 config.cfgDANGA_PR = 0
                 config.cfgKSINIT = 0 '전표탭
                 config.cfgGPR_YONGSU = 0
+                Try
                 GPR.F인쇄()
+                Finally
                 config.cfgFORMDIRECT = cfgFORMDIRECT_
                 config.cfgCONWIN_GPR = cfgCONWIN_GPR_
                 config.cfgFPJAN = cfgFPJAN_
                 config.cfgDANGA_PR = cfgDANGA_PR_
                 config.cfgKSINIT = cfgKSINIT_ '전표탭
                 config.cfgGPR_YONGSU = cfgGPR_YONGSU_
+                End Try
             End If
+            oWork.Dispose()
 
             ' Marks the handled row as deleted; the Update call then sends that delete to the
             ' database, so the slip is not printed again.
@@ -135,9 +143,13 @@ Public Class PDAprint
             lb최근인쇄내역.Text = "최근전표인쇄내역은 " & mdate & "일자 " & mJunNo
             lb최근인쇄내역.ForeColor = Color.Red
         End If
+        Catch ex As Exception
+            lb상태.Text = "<ERROR> " & ex.Message
+        Finally
         cn.Close()
 
         Timer1.Enabled = True
+        End Try
     End Sub
 
     Private Sub PDAprint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -149,8 +161,9 @@ Public Class PDAprint
             BackColor = config.cfg가변창바탕색
         End If
         Timer1.Enabled = False
+        Dim cn As OleDb.OleDbConnection = Nothing
         Try
-            Dim cn As New OleDb.OleDbConnection(config.ConnStr)
+            cn = New OleDb.OleDbConnection(config.ConnStr)
             Dim spCmd As OleDbCommand
             cn.Open()
             ' Creates the queue table when it is missing. Its MDate and MJunNo columns are the
@@ -165,6 +178,7 @@ Public Class PDAprint
             cn.Close()
 
         Catch ex As Exception
+            If cn IsNot Nothing Then cn.Close()
             lb상태.Text = "<ERROR>"
             MsgBox(" 인쇄전표 처리중 Error " & ex.Message, MsgBoxStyle.Critical, "PDA 전표인쇄")
             ' Leaving here skips re-enabling the timer, so after a failed table check nothing is
