@@ -166,11 +166,13 @@ Public Class [POST]
             ' catch. The catch resets the cursor and returns False without touching the grid.
             Dim req As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(OpenApiURL)
             req.Referer = "http://www.clinic-soft.example"
-            Dim result As System.Net.WebResponse = req.GetResponse()
-            Dim resultStream As System.IO.Stream = result.GetResponseStream()
-            resultStream.WriteTimeout = 5000
-            fileResult = New System.IO.StreamReader(resultStream)
-            oDS.ReadXml(fileResult)
+            Using result As System.Net.WebResponse = req.GetResponse()
+                Dim resultStream As System.IO.Stream = result.GetResponseStream()
+                resultStream.ReadTimeout = 5000
+                fileResult = New System.IO.StreamReader(resultStream)
+                oDS.ReadXml(fileResult)
+                fileResult.Close()
+            End Using
         Catch elo As Exception
             Me.Cursor = Cursors.Arrow
             MsgBox("인터넷 속도가 늦어 웹서버에 접속할수가업스니 5분후에 다시 시도하시요!")
@@ -228,6 +230,7 @@ Public Class [POST]
 
         ' A single row whose first column is blank is the service's marker for no matches.
         If oDT.Rows.Count = 1 And oDT.Rows(0).Item(0).ToString.Trim.Length = 0 Then
+            Me.Fp.Sheets(0).RowCount = 0
             Me.Cursor = Cursors.Arrow
             MsgBox("검색된 데이타가 없습니다", MsgBoxStyle.Information, "확인")
             Return False
@@ -295,16 +298,22 @@ Public Class [POST]
         Try
             Dim req As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(OpenApiURL)
             req.Referer = "http://www.clinic-soft.example"
-            Dim result As System.Net.WebResponse = req.GetResponse()
-            Dim resultStream As System.IO.Stream = result.GetResponseStream()
-            resultStream.WriteTimeout = 5000
-            fileResult = New System.IO.StreamReader(resultStream)
-            oDS.ReadXml(fileResult)
+            Using result As System.Net.WebResponse = req.GetResponse()
+                Dim resultStream As System.IO.Stream = result.GetResponseStream()
+                resultStream.WriteTimeout = 5000
+                fileResult = New System.IO.StreamReader(resultStream)
+                oDS.ReadXml(fileResult)
+                fileResult.Close()
+            End Using
         Catch elo As Exception
             MsgBox("인터넷 속도가 늦어 웹서버에 접속할수가업스니 5분후에 다시 시도하시요!")
             Return False
         End Try
         '-----------------------------------------------------------------------------
+        If oDS.Tables.Count = 1 Then    '1 테이블이면 이는 오류 메시지임
+            MsgBox(oDS.Tables(0).Rows(0).ItemArray(5), MsgBoxStyle.Critical, "openAPI에서 다음과같은 에러가 발생하였습니다")
+            Return False
+        End If
         Dim oDT = oDS.Tables(1)
         FpS.RowCount = 0
         FpS.RowCount = oDT.Rows.Count
@@ -626,11 +635,13 @@ Public Class [POST]
         Try
             Dim req As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(OpenApiURL)
             req.Referer = "http://www.clinic-soft.example"
-            Dim result As System.Net.WebResponse = req.GetResponse()
-            Dim resultStream As System.IO.Stream = result.GetResponseStream()
-            resultStream.WriteTimeout = 5000
-            fileResult = New System.IO.StreamReader(resultStream)
-            oDS.ReadXml(fileResult)
+            Using result As System.Net.WebResponse = req.GetResponse()
+                Dim resultStream As System.IO.Stream = result.GetResponseStream()
+                resultStream.WriteTimeout = 5000
+                fileResult = New System.IO.StreamReader(resultStream)
+                oDS.ReadXml(fileResult)
+                fileResult.Close()
+            End Using
         Catch elo As Exception
 
             Me.Cursor = Cursors.Arrow
