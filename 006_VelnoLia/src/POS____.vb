@@ -16,6 +16,7 @@ Public Class POS보조화면
     Dim mstr광고문 As String = "%3002200%"
     Dim mstr변수명 As String
     Dim m계산서발행완료 As Boolean = False
+    Dim mstr웹문서 As String = Nothing
 
 
     Public Sub New()
@@ -123,8 +124,8 @@ Public Class POS보조화면
                         sb.Append("%3004860%")
                         sb.Append("%3004878%")
 
+                        mstr웹문서 = sb.ToString
                         web.Navigate("%3004894%")
-                        web.Document.Write(sb.ToString)
                     Case "%3004920%"
                         sb.Append("%3004934%")
                         sb.Append("%3004998%" + EVENT_NO + "%3005028%")
@@ -133,9 +134,9 @@ Public Class POS보조화면
                         sb.Append("%3005248%")
                         sb.Append("%3005268%")
                         sb.Append("%3005286%")
+                        mstr웹문서 = sb.ToString
                         web.Navigate("%3005302%")
 
-                        web.Document.Write(sb.ToString)
                     Case Else
                         web.Navigate(EVENT_NO)
                 End Select
@@ -246,6 +247,10 @@ Public Class POS보조화면
     End Sub
 
     Private Sub ed보조Web_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles web.DocumentCompleted
-
+        If mstr웹문서 IsNot Nothing AndAlso web.Document IsNot Nothing Then
+            Dim strHtml As String = mstr웹문서
+            mstr웹문서 = Nothing
+            web.Document.Write(strHtml)
+        End If
     End Sub
 End Class
