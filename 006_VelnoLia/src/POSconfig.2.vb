@@ -360,9 +360,9 @@ Partial Public Class POSconfig
             SetInfo.UseJijomInfo = False
         End If
 
-        ' This assignment runs last, so the stored UseJijomInfo always equals the checkbox,
-        ' whichever sales type is chosen.
-        SetInfo.UseJijomInfo = cbUseJijomInfo.Checked
+        ' This assignment runs last, so the stored UseJijomInfo equals the checkbox only under
+        ' the 지점형 sales type.
+        SetInfo.UseJijomInfo = rbJijom.Checked AndAlso cbUseJijomInfo.Checked
 
         If rbScr1024x768.Checked Then
             SetInfo.ScrResolution = eScrResolution.scr1024x768
