@@ -221,7 +221,9 @@ Public Class POSprint
 
                 .MinimizeBox = False
                 .ShowDialog()
+                .Dispose()
             End With
+            frmSheet.Dispose()
         End With
     End Sub
 
