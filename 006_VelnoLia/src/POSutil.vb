@@ -34,9 +34,9 @@ Module POSutil
     Public Function pos적색한도전표제한(_Dt As DataTable, p잔액값 As decimal) As Boolean
         '----------------------------------------------------------------------------------
         IF xPosMode <> "한장결재" Then Return True
-        ' An empty table returns early only when AllowIpgum is set. The Rows(0) reads below need
+        ' An empty table returns early. The Rows(0) reads below need
         ' at least one row.
-        If SetInfo.AllowIpgum AndAlso _Dt.Rows.Count = 0 Then Return True
+        If _Dt.Rows.Count = 0 Then Return True
 
         Dim _CritMode As Integer, _CritCode As Integer, _Kind As Integer
         ' Kinds 3, 5 and 11 are judged by PANMAECustCode under mode 3. _Kind stays 0 in this
@@ -295,7 +295,7 @@ Module POSutil
                 Else
                     n위치 = drAT("승인번호", s적요, False)
                     bCancel = False
-                    s카드승인번호 = SUBS(s적요, n위치 + 3, 17).Trim()
+                    If n위치 > 0 Then s카드승인번호 = SUBS(s적요, n위치 + 3, 17).Trim()
                 End If
             End If
         End If
@@ -381,7 +381,7 @@ Module POSutil
         Dim n전표번호 As Integer = -1
 
         ' Every Dt row is scanned. Product rows (제품코드 > 0) feed the grid and total. A non-product
-        ' row whose code text holds the marker becomes n전표번호, which is a Dt row index; the last
+        ' row whose etc text holds the marker becomes n전표번호, which is a Dt row index; the last
         ' such row wins.
         For i As Integer = 0 To clsPayment객체.Dt.Rows.Count - 1
             With clsPayment객체.Dt.Rows(i)
@@ -408,15 +408,15 @@ Module POSutil
 
                     ' The voucher total adds 잔액 plus 입금액 over product rows only.
                     n전표합계 += .Item("잔액") + .Item("입금액")
-                ElseIf drAT("카드번호 " & REPL("*", 10), CStr(.Item("제품코드")), False) > 0 Then
+                ElseIf drAT("카드번호 " & REPL("*", 10), CStr(.Item("etc")), False) > 0 Then
                     n전표번호 = i
                 End If
 
                 ' Kind is checked on every row, product or not. Kinds 1, 2, 5, 6 and xKIND.지수 add
-                ' 타입코드 to 현금, and kinds 11 and 12 add 부가세 to 신용.
+                ' 부가세 to 현금, and kinds 11 and 12 add 부가세 to 신용.
                 Select Case .Item("kind")
                     Case 1, 2, 5, 6, xKIND.지수
-                        현금 += .Item("타입코드")
+                        현금 += .Item("부가세")
                     Case 11, 12
                         신용 += .Item("부가세")
                 End Select
