@@ -94,9 +94,10 @@ Partial Public Class PaperOrder : Inherits System.Windows.Forms.Form
             tb예금주.Visible = False
             tb팩스.Visible = False
             bt계좌변경.Visible = False
+        Else
+            ' Otherwise tb계좌 is made visible.
+            tb계좌.Visible = True
         End If
-        ' This runs after the If, so tb계좌 is visible whichever branch was taken.
-        tb계좌.Visible = True
     End Sub
 
     ''' <summary>
