@@ -82,15 +82,15 @@ Public Class PaperOrder1510
         Next
         ' The padding keeps the flag fields at the fixed positions 41 onward that Load reads.
         tmp += SPACE(20)
-        tmp += StrIF(rd발행희망.Checked, "X", "X")
+        tmp += StrIF(rd발행희망.Checked, "X", "S")
         tmp += STRZERO(cb겹.SelectedIndex, 1)
         tmp += STRZERO(cb라인.SelectedIndex, 1)
-        tmp += StrIF(ck기타정보.Checked, "X", "X")
+        tmp += StrIF(ck기타정보.Checked, "X", " ")
 
-        tmp += StrIF(ck도장.Checked, "X", "X")
+        tmp += StrIF(ck도장.Checked, "X", " ")
 
-        tmp += StrIF(ck사업자정보.Checked, "X", "X")
-        tmp += StrIF(ck원산지관련.Checked, "X", "X")
+        tmp += StrIF(ck사업자정보.Checked, "X", " ")
+        tmp += StrIF(ck원산지관련.Checked, "X", " ")
 
         ' Writing only on a difference avoids saving the same string on every close.
         If 최종결과 = tmp Then
@@ -116,7 +116,7 @@ Public Class PaperOrder1510
         lb총금액.ForeColor = Color.White
         lb총금액.BackColor = ColorTranslator.FromHtml("#414141")
 
-        Dim tmp As String = cfgRead("Paper_주문서유저디폴트", "", "")
+        Dim tmp As String = cfgRead("Paper_주문서유저관리", "", "")
         ' The saved string is split into nine contact fields in the same order that FormClosing
         ' joins them. Empty parts are refilled from the sv globals further down.
         Dim tmpA As String() = drSPLIT(tmp, "_", 9, 1000)
