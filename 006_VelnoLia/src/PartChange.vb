@@ -281,6 +281,11 @@ Public Class PartChange
         End If
         xdaSEL_OLD = New System.Data.OleDb.OleDbDataAdapter(st품목조회, con품목코드)
         xcbSEL_OLD = New System.Data.OleDb.OleDbCommandBuilder(xdaSEL_OLD)
+        ' The select joins three tables, so the update command is given explicitly for 본사재고.
+        xdaSEL_OLD.UpdateCommand = New System.Data.OleDb.OleDbCommand("Update 본사재고 Set 대분류코드=? Where 제품코드=? and 대분류코드=?", con품목코드)
+        xdaSEL_OLD.UpdateCommand.Parameters.Add("p대분류코드", OleDbType.Integer, 0, "대분류코드")
+        xdaSEL_OLD.UpdateCommand.Parameters.Add("p제품코드", OleDbType.Integer, 0, "제품코드").SourceVersion = System.Data.DataRowVersion.Original
+        xdaSEL_OLD.UpdateCommand.Parameters.Add("p원대분류코드", OleDbType.Integer, 0, "대분류코드").SourceVersion = System.Data.DataRowVersion.Original
         xdbSEL_OLD = New System.Data.DataTable      '그리드에 불러온 데이타셋
         xdaSEL_OLD.Fill(xdbSEL_OLD)                 '데이타셋에 모집단(디비에서 끌어옴)
 
