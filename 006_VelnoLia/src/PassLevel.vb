@@ -223,6 +223,8 @@ Public Class PassLevel
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            cn.Close()
+            Exit Sub
         End Try
 
         Call F작업로그기록(cn, tb아이디추가.Text.ToUpper, "부서파일생성", False, "", 0, "")
@@ -287,16 +289,16 @@ Public Class PassLevel
 
         cn.Open()
         cmd = cn.CreateCommand
-        cmdLine = "SELECT XNO2 FROM KIDCL999M WHERE XID = ?"
+        cmdLine = "SELECT XNO2 FROM KIDCL999M WHERE PARTID = ?"
         cmd.CommandText = cmdLine
-        cmd.Parameters.AddWithValue("XID", If(xID, ""))
+        cmd.Parameters.AddWithValue("PARTID", If(sID, ""))
         drFirst = cmd.ExecuteReader
 
         If drFirst.Read Then
             s액세스ID = NullToStr(drFirst("XNO2"))
             drFirst.Close()
         Else
-            MsgBox("ID 존재하지않음...", MsgBoxStyle.Critical, xID)
+            MsgBox("ID 존재하지않음...", MsgBoxStyle.Critical, sID)
             drFirst.Close()
             cn.Close()
             Exit Sub
@@ -329,8 +331,8 @@ Public Class PassLevel
         usersProfile.n복수공급자 = n복수공급자
 
         cmd.Parameters.Clear()
-        cmd.CommandText = "UPDATE KIDCL999M SET X전표번호관리 = ?, XNO2 = ? WHERE PARTID = ?"
-        cmd.Parameters.AddWithValue("X전표번호관리", levels)
+        cmd.CommandText = "UPDATE KIDCL999M SET 전표번호관리 = ?, XNO2 = ? WHERE PARTID = ?"
+        cmd.Parameters.AddWithValue("전표번호관리", levels)
         cmd.Parameters.AddWithValue("XNO2", usersProfile.Encoding())
         cmd.Parameters.AddWithValue("PARTID", If(sID, ""))
         cmd.ExecuteNonQuery()
@@ -743,7 +745,7 @@ Public Class PassLevel
                 daNew.Fill(dt)
                 If dt.Rows.Count > 0 Then
                     dataRow = dt.Rows(0)
-                    If XDBSOURCE = dataRow("XDBSOURCE") And XDBDATABAS = dataRow("XDBDATABAS") Then
+                    If XDBSOURCE = dataRow("도메인") And XDBDATABAS = dataRow("XT전용라인1") Then
 
                         Call F아이콘생성()
                         x스마트서버 = True
