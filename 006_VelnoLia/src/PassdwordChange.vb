@@ -23,17 +23,18 @@ Public Class PassdwordChange
         tb새패스워드.Text = tb새패스워드.Text.ToUpper()
 
         If config.x스마트서버 = True Then
-            If F스마트서버체크() = False Then DialogResult = Windows.Forms.DialogResult.Cancel : Exit Sub
+            If F스마트서버체크() = False Then Exit Sub
         End If
 
         cn = New OleDb.OleDbConnection(config.ConnStr) : cn.Open()
+        Try
         cmdTmp = cn.CreateCommand()
 
         cmdTmp.CommandText = "SELECT 사용자ID FROM 시스템암호 Where 사용자ID = ? AND 패스워드 = ?"
         cmdTmp.Parameters.AddWithValue("@사용자ID", tb아이디.Text)
         cmdTmp.Parameters.AddWithValue("@패스워드", tb패스워드.Text.ToUpper())
 
-        If cmdTmp.ExecuteScalar > 0 Then
+        If cmdTmp.ExecuteScalar IsNot Nothing Then
             cmdTmp.Parameters.Clear()
             cmdTmp.CommandText = "UPDATE 시스템암호 Set 패스워드 = ? " & " Where 사용자ID = ?"
             cmdTmp.Parameters.AddWithValue("@패스워드", tb새패스워드.Text)
@@ -56,11 +57,14 @@ Public Class PassdwordChange
                 Exit Sub
             End If
         End If
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Function F스마트서버체크() As Boolean
         Dim cmdTmp As OleDb.OleDbCommand
-        Dim rec As OleDb.OleDbDataReader
+        Dim rec As OleDb.OleDbDataReader = Nothing
         Dim cn As New System.Data.OleDb.OleDbConnection(config.SMARTconnStr)
 
         tbWEBID.Text = tbWEBID.Text.ToUpper()
@@ -83,7 +87,7 @@ Public Class PassdwordChange
             If rec.Read() Then
                 If rec("사용계약종료") = "Y" Then
                     If VIP인증() = False Then Return False
-                    F스마트서버환경(rec)
+                    If F스마트서버환경(rec) = False Then Return False
                 Else
                     MsgBox("계약종료된 웹ID입니다", MsgBoxStyle.Information, tbWEBID.Text)
                     Return False
@@ -99,10 +103,12 @@ Public Class PassdwordChange
                 Return False
             End If
 
-            cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            If rec IsNot Nothing Then rec.Close()
+            cn.Close()
         End Try
 
         Return True
