@@ -65,6 +65,7 @@ Public Class PicEdit
         Dim frm As New ZoomImage(tb위치.Text)
         frm.Text = tb위치.Text
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 
