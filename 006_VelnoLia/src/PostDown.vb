@@ -30,8 +30,14 @@ Partial Public Class PostDown
 
         Dim strFileName As String = "eDUM_dredit.zip"
 
-        Dim md5Client As New System.Net.WebClient 'File Download
-        md5Client.DownloadFile("http://203.0.113.20/" & strFileName, config.XDIR & strFileName)
+        Try
+            Using md5Client As New System.Net.WebClient 'File Download
+                md5Client.DownloadFile("http://203.0.113.20/" & strFileName, config.XDIR & strFileName)
+            End Using
+        Catch ex As System.Net.WebException
+            MsgBox("다운로드 중 이상이 발생하였음 !", MsgBoxStyle.Critical, "주의!!!")
+            End
+        End Try
 
         If System.IO.File.Exists(config.XDIR & strFileName) = False Then
             MsgBox("다운로드 중 이상이 발생하였음 !", MsgBoxStyle.Critical, "주의!!!")
