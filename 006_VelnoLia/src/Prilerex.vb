@@ -649,7 +649,7 @@ Public Class Prilerex
     ''' Bigo.
     ''' </summary>
     Private Sub bt취소_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt취소.Click
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
     Private Sub Prilerex_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
