@@ -125,7 +125,10 @@ Public Class QNAhelp
     End Sub
 
     Private Sub ctm이전_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm이전.Click
-        web.GoBack()
+        Try
+            web.GoBack()
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub ctm다음_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm다음.Click
@@ -222,7 +225,7 @@ Public Class QNAhelp
         ' Every copy of the code is removed first, so adding never duplicates it and removing
         ' leaves none.
         q1즐겨찾기 = STRT(q1즐겨찾기, STRZERO(nn, 5), "")  ' 기존 데이타를 완전제거
-        q1즐겨찾기 = STRT(q1즐겨찾기, ",", ",")
+        q1즐겨찾기 = STRT(q1즐겨찾기, ",,", ",").Trim(","c)
         If isHere Then
             ' A comma goes only between entries, so an empty list becomes just the padded code.
             If q1즐겨찾기.Length > 0 Then
