@@ -108,7 +108,7 @@ Public Class QNAnew
     Dim is전화FAQ열림 As Boolean
 
     ''' <summary>
-    ''' Copy of the last list query, indexed by grid row number in fp_TextTipFetch.
+    ''' Copy of the last list query, searched by the row's autokey in fp_TextTipFetch.
     ''' </summary>
     Dim iothis As DataTable
     Dim ieq As Int32
@@ -1066,10 +1066,13 @@ Public Class QNAnew
     End Sub
 
     Private Sub fp_TextTipFetch(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.TextTipFetchEventArgs) Handles fp.TextTipFetch
-        ' Rows are looked up in iothis by the grid row index of the hovered cell.
+        ' Rows are looked up in iothis by the autokey shown in the hovered grid row.
         If Me.iothis.Rows.Count = 0 Then Exit Sub
         Dim dr As System.Data.DataRow
-        dr = Me.iothis.Rows(e.Row)
+        Dim x키 As Int32 = CInt(Me.fpS.Cells(e.Row, uT.pos("autokey", True, True)).Value)
+        Dim x행들 As System.Data.DataRow() = Me.iothis.Select("autokey = " & CStr(x키))
+        If x행들.Length = 0 Then Exit Sub
+        dr = x행들(0)
         e.TipText = "최초질문등록일 : " & dr("created_on") & " " & dr("update_dt") & vbCrLf & "최초질문등록일/타이틀: " & dr("update_dt") & " " & vbCrLf & _
             dr("FAQ_title") & vbCrLf & dr("content")
         dr = Nothing
