@@ -116,7 +116,7 @@ Public Class QNAtitle
         End If
         ' Setting Checked raises ck즐겨찾기_CheckedChanged, and since b1 is already True this reloads
         ' the list with the department filter.
-        If dt1.Rows.Count < 1000 Then
+        If dt1 IsNot Nothing AndAlso dt1.Rows.Count < 1000 Then
             ck즐겨찾기.Checked = True
         End If
 
@@ -379,9 +379,9 @@ Public Class QNAtitle
         If n1 > 0 Then
             c부품 = "/" & lstPart.Cells(n1, 1).Text & "/"
             ' For part "진료" the token is "/진료/" (4 characters), giving "len(유형)>4 and
-            ' instr(유형,'/진료/')>0"; single quotes in the name are doubled so the filter literal
-            ' stays valid.
-            dv1.RowFilter = "len(유형)>" & c부품.Length & " and instr(유형,'" & c부품.Replace("'", "''") & "')>0"
+            ' 유형 like '*/진료/*'"; single quotes in the name are doubled and pattern characters
+            ' are bracketed so the filter literal stays valid.
+            dv1.RowFilter = "len(유형)>" & c부품.Length & " and 유형 like '*" & F패턴문자(c부품).Replace("'", "''") & "*'"
         End If
         fpS.RowCount = 0
         fpS.RowCount = dv1.Count
@@ -402,6 +402,18 @@ Public Class QNAtitle
         End If
         FpPart.Font = fn1
     End Sub
+    '-------------------------------------------------------------------------------
+    Private Function F패턴문자(ByVal c As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each ch As Char In c
+            If ch = "*"c OrElse ch = "%"c OrElse ch = "["c OrElse ch = "]"c Then
+                sb.Append("[").Append(ch).Append("]")
+            Else
+                sb.Append(ch)
+            End If
+        Next
+        Return sb.ToString
+    End Function
     '-------------------------------------------------------------------------------
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' Enter in the search box runs the same search as the button.
