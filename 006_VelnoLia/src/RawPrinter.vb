@@ -19,9 +19,10 @@ Module RawPrinter
 
     Sub Print_Start()
         Try
-            ' Opens RAW_DIR for appending, using code page 949 encoding; any failure is swallowed.
+            ' Opens RAW_DIR for appending, using code page 949 encoding; any failure is passed to the caller.
             sw = New IO.StreamWriter(RAW_DIR, True, System.Text.Encoding.GetEncoding(949))
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
