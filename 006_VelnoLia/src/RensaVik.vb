@@ -124,7 +124,6 @@ Public Class RensaVik
 
         ' Built from row 0; element 3 fills two parts of the string.
         ConnStr한국본사 = "Provider=" & al지점정보(0)(2) & ";<PART1>=" & al지점정보(0)(3) & ";<PART2>=" & al지점정보(0)(3) & ";<PART3>=" & al지점정보(0)(4)
-        ck오늘_CheckedChanged(sender, e)
 
         ' Holds every code, head office included, so IndexOf results line up with al지점정보 rows.
         For s = 0 To al지점정보.Count - 1
@@ -156,6 +155,7 @@ Public Class RensaVik
         cb시작분.Text = STRZERO(x가상시계.Minute, 2)
 
         화면생성 = True
+        ck오늘_CheckedChanged(sender, e)
     End Sub
 
     ''' <summary>
@@ -171,13 +171,13 @@ Public Class RensaVik
         dt2.CustomFormat = "yyyy-MM-dd"
 
         ' dt2 takes dt1's lower bound so both pickers share the same earliest date.
-        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & ".01.01")
+        dt1.MinDate = CTOD(drSTR(svSTARTYEAR, 4) & "-01-01")
         dt2.MinDate = dt1.MinDate
         If ck오늘.Checked = True Then
             dt1.Value = Today
             dt2.Value = Today
         Else
-            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 6) & ".01")
+            dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & "01")
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
@@ -239,7 +239,7 @@ Public Class RensaVik
         ConnStrSET()
 
         '1:판매코드_건수, 2:판매내역_건수,...99
-        PBar1.Maximum = ConnStr지점코드.Count * 4 + 1 + 1
+        Me.Invoke(New MethodInvoker(Sub() PBar1.Maximum = ConnStr지점코드.Count * 4 + 1 + 1))
 
         ' With n branches, th번호 ends at 1 + 4n while Maximum is 4n + 2. For n = 3 the bar stops at
         ' 13 of 14, shown as 92.9%, until ProgBarUp resets it.
@@ -262,7 +262,7 @@ Public Class RensaVik
         ' One query per year view from 2012 to th월2, all appended to one table. There is only an
         ' upper date bound, so every earlier row is kept. For th월2 = 2014 that is three queries.
         For 년 = 2012 To th월2
-            YY = "SELECT 재고수량, 단가, 계량단위, 품명변경, 품명, 상품코드, 거래처코드, 사업장코드, 입출고구분, " & _
+            YY = "SELECT 양식, 재고수량, 단가, 계량단위, 품명변경, 품명, 상품코드, 거래처코드, 사업장코드, 입출고구분, " & _
                  "주문번호, 주문차군, 주문순번, " & _
                  "연계번호 , 연계차군, 연계순번, 단가구분, Right(일자,2) AS 일, " & _
                  "left(일자,4)+'-'+substring(일자,5,2)+'-'+Right(일자,2) AS 일자 " & _
@@ -445,7 +445,7 @@ Public Class RensaVik
                     End If
                     ' Takes 재고수량 from the last matching row of the sorted view, or 0 when none
                     ' match.
-                    dt주문재고.DefaultView.RowFilter = "일자 = '" & DTOC(dt1.Value, False, 0) & "' AND 업소코드 = '" & al품명(II) & "'"
+                    dt주문재고.DefaultView.RowFilter = "일자 = '" & Format(dt1.Value, "yyyy-MM-dd") & "' AND 상품코드 = '" & al품명(II) & "'"
                     If dt주문재고.DefaultView.Count > 0 Then
                         주문수량 = dt주문재고.DefaultView(dt주문재고.DefaultView.Count - 1).Item("재고수량")
                     Else
@@ -482,13 +482,13 @@ Public Class RensaVik
                 End If
                 거래형태 = drs.Item("입출고구분")
                 수량 = drs.Item("재고수량")
-                dt주문재고.DefaultView.RowFilter = "일자 = '" & DTOC(dt1.Value, False, 0) & "' AND 업소코드 = '" & drs.Item("상품코드") & "'"
+                dt주문재고.DefaultView.RowFilter = "일자 = '" & Format(dt1.Value, "yyyy-MM-dd") & "' AND 상품코드 = '" & drs.Item("상품코드") & "'"
                 If dt주문재고.DefaultView.Count > 0 Then
                     주문수량 = dt주문재고.DefaultView(dt주문재고.DefaultView.Count - 1).Item("재고수량")
                 Else
                     주문수량 = 0
                 End If
-                ' Any other 입출고구분 keeps whatever 사업장코드 the previous insert left in the parameter.
+                ' Any other 입출고구분 takes the row's own 사업장코드.
                 Select Case 거래형태
                     Case 1, 3, 19, 22   '구입처리
                         cmd한국본사.Parameters("@사업장코드").Value = "KR0000"
@@ -496,6 +496,8 @@ Public Class RensaVik
                         cmd한국본사.Parameters("@사업장코드").Value = "KR0001"
                     Case 10, 27  '주문처리
                         cmd한국본사.Parameters("@사업장코드").Value = "KR0002"
+                    Case Else
+                        cmd한국본사.Parameters("@사업장코드").Value = drs.Item("사업장코드")
                 End Select
                 주문단가 = 수량
                 ' Sales (2, 4, 23) and orders (10, 27) with positive 수량 fill the first three value
@@ -553,10 +555,10 @@ Public Class RensaVik
                 drs = dt지점판매.DefaultView.Item(II)
                 cmd한국본사.Parameters("@일자").Value = CTOD(drs.Item("일자"))
                 cmd한국본사.Parameters("@거래처코드").Value = 거래처코드
-                ' 지외 rows are keyed by 업소코드 and others by 상품코드, but the price lookup below always
-                ' uses 업소코드.
+                ' The branch query has no 업소코드, so 지외 rows are keyed by 상품코드 as in the first loop,
+                ' the same code the price lookup below uses.
                 If drs.Item("입출고구분") = xKIND.지외 Then
-                    cmd한국본사.Parameters("@업소코드").Value = drs.Item("업소코드")
+                    cmd한국본사.Parameters("@업소코드").Value = drs.Item("상품코드")
                 Else
                     cmd한국본사.Parameters("@업소코드").Value = drs.Item("상품코드")
                 End If
@@ -568,9 +570,9 @@ Public Class RensaVik
                 cmd한국본사.Parameters("@연계번호").Value = 0
                 cmd한국본사.Parameters("@연계순번").Value = 0
                 cmd한국본사.Parameters("@재고수량").Value = 0
-                ' Rows whose 업소코드 is empty or absent from the price list are not inserted at all.
-                index = dt한국본사ITEM.DefaultView.Find(drs.Item("업소코드"))
-                If index > -1 AndAlso drs.Item("업소코드").ToString.Length > 0 Then
+                ' Rows whose 상품코드 is empty or absent from the price list are not inserted at all.
+                index = dt한국본사ITEM.DefaultView.Find(drs.Item("상품코드"))
+                If index > -1 AndAlso drs.Item("상품코드").ToString.Length > 0 Then
                     단가 = drVAL(dt한국본사ITEM.DefaultView(index).Item("단가"), True)
                     ' Type 0 rows store the amount in 주문번호: 재고수량 6 at price 20 gives 120. Other
                     ' rows put it in 연계순번 and multiply 재고수량 by the matched order quantity.
@@ -583,15 +585,14 @@ Public Class RensaVik
 
                         행사거래 = drs.Item("단가구분")
                         주문번호 = drs.Item("주문번호")
-                        주문차군 = drs.Item("경찰소방코드")
+                        주문차군 = drs.Item("주문차군")
                         거래형태 = drs.Item("입출고구분")
                         주문순번 = drs.Item("주문순번")
                         수량 = drs.Item("재고수량")
-                        일괄건수 = drs.Item("정산금액")
 
-                        ' Matches head-office rows by 주문번호 and by the price row's 출고양식, taking the
+                        ' Matches head-office rows by 주문번호 and by the branch row's 주문차군, taking the
                         ' last match.
-                        dt주문재고.DefaultView.RowFilter = "주문번호 = '" & 주문번호 & "' AND 주문차군 = " & dt한국본사ITEM.DefaultView(index).Item("출고양식")
+                        dt주문재고.DefaultView.RowFilter = "주문번호 = '" & 주문번호 & "' AND 주문차군 = " & 주문차군
                         If dt주문재고.DefaultView.Count > 0 Then
                             주문수량 = dt주문재고.DefaultView(dt주문재고.DefaultView.Count - 1).Item("재고수량")
                         Else
