@@ -101,8 +101,9 @@ Public Class SAGT2new
         ' One connection serves all the reads and is closed before the form appears; save opens
         ' its own connection.
         cn.Open()
+        Try
 
-        Dim ad0 As New OleDb.OleDbDataAdapter("SELECT 성명,주민번호 FROM 미생물1 WHERE 코드 = ", cn)
+        Dim ad0 As New OleDb.OleDbDataAdapter("SELECT 코드,성명,주민번호 FROM 미생물1 WHERE 코드 = " & c코드, cn)
         Dim dt0 As New DataTable
         ad0.Fill(dt0)
         Dim view0 As New DataView(dt0)
@@ -196,13 +197,14 @@ Public Class SAGT2new
             before_modify = True
         End If
 
-        ' Assigning these texts raises TextChanged, which sets before_modify even when a stored
-        ' row was found.
+        ' Assigning these texts raises TextChanged, which sets before_modify; it is put back
+        ' afterwards so that only a newly built row counts as changed.
         tb경로우대.Text = view1(0)("경로우대")
         tb장애자.Text = view1(0)("장애자")
         tb부양자20.Text = view1(0)("부양자20")
         tb부양자60.Text = view1(0)("부양자60")
         tb배우자.Text = view1(0)("배우자")
+        before_modify = (view1(0).Row.RowState = DataRowState.Added)
 
         FpS.Cells(0, 5).Text = util.TRG(CDec(view1(0)("전년도납부")), config.xxPICGUM)
 
@@ -216,6 +218,9 @@ Public Class SAGT2new
         ' Fills the totals row and column 5 from the values just loaded.
         Call F현금영수증금액()
 
+        Finally
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Recomputes all totals from the grid text each time it runs. For example, a prior-year
@@ -261,6 +266,9 @@ Public Class SAGT2new
             Dim cn As New OleDb.OleDbConnection(config.ConnStr)
             cn.Open()
             Dim Cmd As OleDb.OleDbCommand = cn.CreateCommand
+            Dim tx As OleDb.OleDbTransaction = cn.BeginTransaction()
+            Cmd.Transaction = tx
+            Try
 
             ' Replaces rather than updates: the existing row for this code (and month) is deleted,
             ' then a full row is inserted.
@@ -306,12 +314,13 @@ Public Class SAGT2new
             For i = 1 To 16
                 Cmd.Parameters("인정_" & p건강보험료(i - 1)).Value = util.drVAL(FpS.Cells(i - 1, 3).Text)
             Next
-            ' Only the insert is inside this block; an error from the delete is not caught here.
-            Try
-                Cmd.CommandText = "INSERT INTO 부양가족" & util.REPL("(@)", 42)
+            ' The delete and the insert are kept together: either both are committed or neither is.
+                Cmd.CommandText = "INSERT INTO " & If(c년월 = "", "부양가족", "부양가족_소급") & util.REPL("(@)", 42)
                 Cmd.ExecuteNonQuery()
+                tx.Commit()
                 Me.DialogResult = DialogResult.OK
             Catch ex As Exception
+                tx.Rollback()
                 MsgBox(ex.Message)
                 Me.DialogResult = DialogResult.Cancel
             Finally
