@@ -392,6 +392,7 @@ Public Class SASIL
         SQL1 = ""
 
         CNN.Open()
+        Try
         '
         '----------------------------------------------------------------------
         ' ★ 1. DataTable 자료 가져오기
@@ -414,9 +415,9 @@ Public Class SASIL
         End Try
         '
         If WORK = 2 Then
-            SQL1 = "SELECT 판매구분,본사판매구분, 본사판매금,본사판매횟수, 현장판매구분, 현장판매금,현장판매횟수 FROM " & "장미수금" & util.drLEFT(ISDATE, 2) _
-                & " WHERE (일자 >= '" & util.drLEFT(ISDATE, 5) _
-                & "01') AND 분류 = '0' AND 거래선 = '" & ISDATE & "'"
+            SQL1 = "SELECT 거래선,판매구분,본사판매구분, 본사판매금,본사판매횟수, 현장판매구분, 현장판매금,현장판매횟수 FROM " & "장미수금" & util.drLEFT(ISDATE, 2) _
+                & " WHERE (일자 >= '" & util.drLEFT(ISDATE, 8) _
+                & "01') AND 분류 = '0'"
             '
             DA1 = New OleDbDataAdapter(SQL1, CNN)
             Try
@@ -507,7 +508,7 @@ Public Class SASIL
                 SAYUN22 = CInt(TB3.Rows(FOR_CNT).Item("본사판매횟수"))
                 NNAPGUM = CDec(TB3.Rows(FOR_CNT).Item("본사판매금"))
                 SNUMBER = CDec(TB3.Rows(FOR_CNT).Item("현장판매금"))
-                ipRow = util.FnumSCAN(frmPRT.fp, CInt(TB3.Rows(FOR_CNT).Item("판매구분")), frmPRT.pos("수금기준", True))
+                ipRow = util.FnumSCAN(frmPRT.fp, CInt(TB3.Rows(FOR_CNT).Item("거래선")), frmPRT.pos("거래선코드", True))
                 If ipRow > -1 Then
                     If ISAGUN <> 8 Then
                         frmPRT.fpS.Cells(ipRow, frmPRT.pos("발생기준", True)).Value += MainUt.DAECHAF(ISAGUN, SAYUN22, NNAPGUM, SNUMBER)
@@ -615,7 +616,9 @@ Public Class SASIL
             End If
         Next
 
-        CNN.Close()
+        Finally
+            CNN.Close()
+        End Try
 
         If WORK = 1 Then
             KyesanGongsik(frmPRT)
