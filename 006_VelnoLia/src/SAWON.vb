@@ -1348,15 +1348,18 @@ Public Class SAWON
         End If
         b검색초기화 = True
 
-        ' S_EDIT returns the code in element 0 and the name in element 1. mSa takes element 0
-        ' whatever it is, but only a positive code updates the name and enables 인쇄.
+        ' S_EDIT returns the code in element 0 and the name in element 1. Only a positive code
+        ' replaces mSa, updates the name and enables 인쇄; otherwise the earlier employee is kept.
         Dim rtn As String() = CType(S_EDIT(0, sa이름, False, False), String())
-        mSa = CInt(rtn(0))
-        If mSa > 0 Then
+        If CInt(rtn(0)) > 0 Then
+            mSa = CInt(rtn(0))
             tb사원.Text = rtn(1)
             sa이름 = rtn(1)
             bt인쇄.Enabled = True
             bt인쇄.Focus()
+        ElseIf mSa > 0 Then
+            sa이름 = CStr(SaRead("거래처명", mSa))
+            tb사원.Text = sa이름
         End If
         Me.Cursor = Cursors.Arrow
     End Sub
