@@ -144,7 +144,7 @@ Partial Public Class SA_HIS
         If config.cfgFJUNINP5 <> 5 Then
             ' The note column is shown only when cfgFJUNINP5 is 5, the same setting that decides
             ' whether 판매가액 is filled.
-            LstItem.Columns(fpu품목.pos("비고", True, True)).Visible = False
+            LstItem.Columns(fpu품목.pos("비 고", True, True)).Visible = False
         End If
 
 
@@ -281,9 +281,9 @@ Partial Public Class SA_HIS
             Return
         End If
 
-        ' Adds an upper bound on 조회일자 at the end of the chosen day; an empty S조회기간 adds no date
+        ' Adds a lower bound on 조회일자 at the start of the chosen day; an empty S조회기간 adds no date
         ' condition.
-        If S조회기간 <> "" Then S기간조건 = " And 조회일자 <= #" & S조회기간 & " 23:59:59#"
+        If S조회기간 <> "" Then S기간조건 = " And 조회일자 >= #" & S조회기간 & " 00:00:00#"
 
         Dim S매출여부 As String
 
@@ -395,14 +395,15 @@ Partial Public Class SA_HIS
                     LstItem.Cells(n행, fpu품목.pos("품번(상품코드)", True, True)).Text = MainUt.KSTR2(.Item("a품목번호"), .Item("a상품코드"))
 
                     ' A negative quantity on moves of kind 3 or 4 turns the code cell red.
-                    If (.Item("a이동구분") = 3 Or .Item("a이동구분") = 4) And .Item("a수량") < 0 Then
+                    Dim n이동구분 As Double = Val(util.NullToStr(.Item("a이동구분")))
+                    If (n이동구분 = 3 Or n이동구분 = 4) And .Item("a수량") < 0 Then
                         LstItem.Cells(n행, fpu품목.pos("품번(상품코드)", True, True)).ForeColor = Color.Red
                     End If
 
                     ' When 분류 is not blank, the name shows as 상품명-규격; otherwise it shows the bare
                     ' 상품명 and the note column takes 비고.
                     If util.NullToStr(.Item("분류")).Trim.Length > 0 Then
-                        LstItem.Cells(n행, fpu품목.pos("상품명(규격)", True, True)).Text = util.NullToStr(.Item("분류")) & "-" & util.NullToStr(.Item("회사")) & "]"
+                        LstItem.Cells(n행, fpu품목.pos("비 고", True, True)).Text = util.NullToStr(.Item("분류")) & "-" & util.NullToStr(.Item("회사")) & "]"
                         LstItem.Cells(n행, fpu품목.pos("수량", True, True)).Text = .Item("수량")
                         LstItem.Cells(n행, fpu품목.pos("상품명(규격)", True, True)).Text = util.NullToStr(.Item("상품명")) & "-" & util.NullToStr(.Item("규격"))
                     Else
