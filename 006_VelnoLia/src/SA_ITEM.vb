@@ -382,7 +382,12 @@ Public Class SA_ITEM
         sGYE = [SELECT] + strUTIL품목 + [FROM] + strCHK출력
         myDataAdapter = New OleDbDataAdapter(sGYE, myConnection)   '2005/01/12
         myData = New DataTable
-        myDataAdapter.Fill(myData)
+        Try
+            myDataAdapter.Fill(myData)
+        Catch
+            myConnection.Close()
+            Throw
+        End Try
         myDataView = New DataView(myData)
         myDataView.RowStateFilter = DataViewRowState.CurrentRows
         ' Sorting by the partner column fixes the report's column order, because 판매합계 is built in
@@ -487,6 +492,7 @@ Public Class SA_ITEM
             End Try
 
         Next iy
+        myConnection.Close()
 
         Me.Cursor = Cursors.Arrow
 
@@ -734,6 +740,7 @@ Public Class SA_ITEM
             End Try
 
         Next iy
+        myConnection.Close()
 
         Me.Cursor = Cursors.Arrow
 
@@ -784,8 +791,12 @@ Public Class SA_ITEM
             If work = 1 Then
                 Me.iTEM = myRows.Item("입고구분")
             Else
-                ' Unlike prt실행_지정항목, the 출고 key here always comes from 출고구분, whatever 구분 holds.
-                Me.iTEM = myRows.Item("출고구분")
+                ' As in prt실행_지정항목, 구분 19 or 22 takes the 출고 key from 출고위탁구분; all other values take it from 출고구분.
+                If Me.iCFG = 19 Or iCFG = 22 Then
+                    Me.iTEM = myRows.Item("출고위탁구분")
+                Else
+                    Me.iTEM = myRows.Item("출고구분")
+                End If
             End If
 
             iszero = -1
@@ -1046,7 +1057,7 @@ Public Class SA_ITEM
 
             ' An accepted row costs one step here and one in the final compaction loop. A rejected
             ' row takes both steps at once, so the bar still reaches its maximum.
-            If PART_FOUND(Me.iCNT, anyRow_1.Item("권한부여구분")) = True Then
+            If PART_FOUND(anyRow_1.Item("권한부여구분"), anyRow_1.Item("거래상태")) = True Then
 
                 PERSENT = PERSENT + 1
                 RCOUNT = RCOUNT + 1
