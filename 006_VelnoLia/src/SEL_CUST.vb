@@ -172,6 +172,7 @@ Public Class SEL_CUST
 
         ReDim vatGU(-1)
         OleDbConn1.Open()
+        Try
 
         If rdVAT강제발행처.Checked Then
             OleDbComm1 = OleDbConn1.CreateCommand
@@ -241,10 +242,10 @@ Public Class SEL_CUST
             DTBASE = New DataTable
             da.Fill(DTBASE)
 
-            sALQ = "SELECT cusau, cusames, juktyun, imsday, gubun, jamt, duly FROM dju WHERE jubunclss<=5 AND imssayo<>58 AND imskum<>98 AND gubun=1 AND imsday>='" & util.drLEFT(D1, 5) & _
+            sALQ = "SELECT cusau, cusames, juktyun, imsday, imssayo, gubun, jamt, duly FROM dju WHERE jubunclss<=5 AND imssayo<>58 AND imskum<>98 AND gubun=1 AND imsday>='" & util.drLEFT(D1, 5) & _
              "' AND imsday<='" & D2 & _
              "' AND mEXIST=1" & sSURAT
-            sALQ2 = "SELECT cusau, cusames, juktyun, imsday, gubun, jamt, duly FROM dju WHERE jubunclss<=5 AND imssayo<>58 AND imskum<>98 AND gubun=3 AND imsday>='" & util.drLEFT(D1, 5) & _
+            sALQ2 = "SELECT cusau, cusames, juktyun, imsday, imssayo, gubun, jamt, duly FROM dju WHERE jubunclss<=5 AND imssayo<>58 AND imskum<>98 AND gubun=3 AND imsday>='" & util.drLEFT(D1, 5) & _
              "' AND imsday<='" & D2 & _
              "' AND mEXIST=1"
             sALQ = util.UNION_ALL_전표(dt미수기준일.Value.Year, dt미수기준일.Value.Year, sALQ, 1)
@@ -287,7 +288,7 @@ Public Class SEL_CUST
                                 Exit For
                             End If
                             sDAY = .Item("juktyun")
-                            nSAYO = .Item("imsday")
+                            nSAYO = .Item("imssayo")
                             nCUSAU = .Item("cusau")
                             nGUBUN = .Item("gubun")
                             DAECHA = .Item("jamt")
@@ -359,8 +360,10 @@ Public Class SEL_CUST
             End With
         Next
 
-
-        OleDbConn1.Close()
+        Finally
+            If OleDbRead1 IsNot Nothing Then OleDbRead1.Close()
+            OleDbConn1.Close()
+        End Try
 
         bFLAG = False
         CheckBox1.Checked = True
@@ -379,6 +382,7 @@ Public Class SEL_CUST
         Dim I As Integer
 
         If ListView1.Items.Count = 0 Then Exit Sub
+        If ListView1.SelectedIndices.Count = 0 Then Exit Sub
         For Each I In ListView1.SelectedIndices
             ItemSelected = I
         Next
