@@ -6,7 +6,7 @@ Public Class SEL_CUST_SA
     Dim CUSTREAD As OleDb.OleDbDataReader
     Dim _cfg사원조회환경 As String
     Dim cfg_Init As String = "옵션거래처마스타"
-    Dim cfg_Def As String = "006002001"
+    Dim cfg_Def As String = "060201"
 
 
     Dim cfgRead As String
@@ -311,6 +311,7 @@ Public Class SEL_CUST_SA
         End If
 
         CUSTCONN.Open()
+        Try
 
         If rdVAT강제발행처.Checked = True Then
 
@@ -340,7 +341,7 @@ Public Class SEL_CUST_SA
 
         CUSTCMD = CUSTCONN.CreateCommand
         CUSTCMD.CommandType = CommandType.Text
-        CUSTCMD.CommandText = "SELECT * FROM CUSTOMM WHERE" & DOUT & " AND CSNO BETWEEN ? AND ?" & " ORDER BY " & F3
+        CUSTCMD.CommandText = "SELECT * FROM CUSTOMM WHERE" & DOUT & IIf(DOUT = "", "", " AND") & " CSNO BETWEEN ? AND ?" & " ORDER BY " & F3
         CUSTCMD.Parameters.AddWithValue("@KINDST", Val(tbKINDST.Text))
         CUSTCMD.Parameters.AddWithValue("@KINDEN", Val(tbKINDEN.Text))
         CUSTREAD = CUSTCMD.ExecuteReader
@@ -379,8 +380,10 @@ Public Class SEL_CUST_SA
 SKIPFSTA:
         Loop
 
-        CUSTREAD.Close()
-        CUSTCONN.Close()
+        Finally
+            If CUSTREAD IsNot Nothing AndAlso Not CUSTREAD.IsClosed Then CUSTREAD.Close()
+            CUSTCONN.Close()
+        End Try
 
         chkFirst = False
         ck전체선택.Checked = True
@@ -413,7 +416,7 @@ SKIPFSTA:
 
         CUSTCMD = CUSTCONN.CreateCommand
         CUSTCMD.CommandType = CommandType.Text
-        CUSTCMD.CommandText = "SELECT * FROM SAMAST WHERE" & DOUT & " ORDER BY " & F3
+        CUSTCMD.CommandText = "SELECT * FROM SAMAST" & IIf(DOUT = "", "", " WHERE" & DOUT) & " ORDER BY " & F3
         CUSTREAD = CUSTCMD.ExecuteReader
 
         Do While CUSTREAD.Read
@@ -462,7 +465,7 @@ SKIPFSTA:
 
         CUSTCMD = CUSTCONN.CreateCommand
         CUSTCMD.CommandType = CommandType.Text
-        CUSTCMD.CommandText = "SELECT * FROM MEMBERM WHERE" & DOUT & " ORDER BY " & F3
+        CUSTCMD.CommandText = "SELECT * FROM MEMBERM" & IIf(DOUT = "", "", " WHERE" & DOUT) & " ORDER BY " & F3
         CUSTREAD = CUSTCMD.ExecuteReader
 
         Do While CUSTREAD.Read
