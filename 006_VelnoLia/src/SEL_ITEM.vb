@@ -184,11 +184,10 @@ Public Class SEL_ITEM
         If ListView1.Items.Count = 0 Then Exit Sub
         If ListView1.SelectedIndices.Count = 0 Then Exit Sub
         Dim index As Integer
-        For Each index In ListView1.SelectedIndices
-
+        For index = ListView1.SelectedIndices.Count - 1 To 0 Step -1
+            ListView1.Items(ListView1.SelectedIndices(index)).Remove()
 
         Next
-        ListView1.Items(index).Remove()
 
 
     End Sub
