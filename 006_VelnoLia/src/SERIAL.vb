@@ -44,7 +44,7 @@ Public Class SERIAL
         ' Lets the form see key events before its child controls do.
         Me.KeyPreview = True
         '겸색어 설정 
-        cb정렬.DataSource = New String() {"No", "거래일자", "거래번호", "구분", "품명", "거래처", "거래처", "가격"}
+        cb정렬.DataSource = New String() {"No", "거래일자", "거래번호", "구분", "품목", "거래처", "거래처2", "금액"}
         ' display and bt저장_Click map the 구분 code to this list by an offset of one, so the order of
         ' KARR fixes which code each item means.
         cb구분.DataSource = KARR
@@ -128,9 +128,12 @@ Public Class SERIAL
         ' cmd_READ uses this open connection and leaves it open, so the caller closes it
         ' afterwards.
         Dim conn As New System.Data.OleDb.OleDbConnection(ConnStr)
-        conn.Open()
-        Call cmd_READ(conn)
-        conn.Close()
+        Try
+            conn.Open()
+            Call cmd_READ(conn)
+        Finally
+            conn.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -160,8 +163,9 @@ Public Class SERIAL
             ' Stores the 종류 code in the 입금 column; display reads it back as a number to pick the
             ' cb구분 item.
             fpS.Cells(ei, aV_fp유틸.pos("입금", True, True)).Text = KSTR2(CInt(NullToNum(dr("종류"))), 0)
-            fpS.Cells(ei, aV_fp유틸.pos("거래처", True, True)).Text = CStr(dr("거래처"))
-            fpS.Cells(ei, aV_fp유틸.pos("거래처2", True, True)).Text = CStr(NullToNum(dr("거래처2")))
+            fpS.Cells(ei, aV_fp유틸.pos("거래처", True, True)).Text = NullToStr(dr("거래처"))
+            fpS.Cells(ei, aV_fp유틸.pos("거래처2", True, True)).Text = NullToStr(dr("거래처2"))
+            fpS.Cells(ei, aV_fp유틸.pos("eos", True, True)).Value = NullToNum(dr("eos"))
             fpS.Cells(ei, aV_fp유틸.pos("출금", True, True)).Text = ""
             dr = Nothing
         Next
@@ -207,7 +211,7 @@ Public Class SERIAL
             ' The "No" choice compares numerically via drVAL, row by row, against the value in
             ' tb검색.
             For eki = row To Me.fpS.RowCount - 1
-                If drVAL(Me.fpS.Cells(eki, aV_fp유틸.pos("소속No", True, True)).Text, True) = drVAL(Me.tb검색.Text, True) Then
+                If drVAL(Me.fpS.Cells(eki, aV_fp유틸.pos("NO", True, True)).Text, True) = drVAL(Me.tb검색.Text, True) Then
                     ei = eki
                     Exit For
                 End If
@@ -413,6 +417,7 @@ Public Class SERIAL
     ''' </summary>
     Private Sub cmd_SAVE()
         Dim conn As New System.Data.OleDb.OleDbConnection(ConnStr)
+        Try
         conn.Open()
         Dim cmd1 As System.Data.OleDb.OleDbCommand = conn.CreateCommand()
         '삭제할 것이 있으면  
@@ -457,7 +462,9 @@ Public Class SERIAL
         Next
         ' Reloading re-reads the table and returns the form to browse mode.
         Call cmd_READ(conn)
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
 
     Private Sub fp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyUp
