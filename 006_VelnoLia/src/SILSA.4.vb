@@ -48,6 +48,7 @@ Partial Public Class SILSA
         Dim Connection As OleDbConnection = New OleDbConnection(config.ConnStr)
         Me.Cursor = Cursors.WaitCursor
         Connection.Open()
+        Try
         Dim sql As String = ""
         ' The exclusion clause is spliced in after the category condition in category mode, or
         ' straight after the ON clause otherwise.
@@ -55,15 +56,15 @@ Partial Public Class SILSA
         If rd대분류별처리.Checked Then
             ' The first two characters of mCode are compared with the category code, e.g. code 12
             ' gives left(mcode,2)=12.
-            sql = "SELECT bChk,iCust,vCrNo,mCode,c.vnam1,c.ano1,sum(iAmt) as 현재고 " & _
+            sql = "SELECT bChk,bQty,iCust,vCrNo,mCode,c.vnam1,c.ano1,sum(iAmt) as 현재고 " & _
                 "FROM viCrNo as v left join Cname as c " & _
                 "ON (v.iCust = c.autono) " & _
                 "where left(mcode,2)=" & util.drVAL(lb대분류코드.Text) & sql & _
-                " group by iCust,vCrNo,mCode,c.vnam1,c.ano1,bCHK " & _
+                " group by iCust,vCrNo,mCode,c.vnam1,c.ano1,bQty,bCHK " & _
                 " order by iCust,vCrNo,mCode"
 
         Else
-            sql = "SELECT bCHK,iCust,vCrNo,mCode,c.vnam1,c.ano1,sum(iAmt) as 현재고 " &
+            sql = "SELECT bCHK,bQty,iCust,vCrNo,mCode,c.vnam1,c.ano1,sum(iAmt) as 현재고 " &
                 "FROM viCrNo as v left join Cname as c " &
                 "ON (v.iCust = c.autono) " & sql &
                 " group by iCust,vCrNo,mCode,c.vnam1,c.ano1,bQty,bCHK " &
@@ -184,7 +185,9 @@ Partial Public Class SILSA
                 row = Nothing
             Next
             End With
-        Connection.Close()
+        Finally
+            Connection.Close()
+        End Try
         ' Both ranges run between named columns, so every column from 기존단가 to 매입가 and from 실재고 to
         ' 비고 becomes editable.
         fpS.Columns(altd.pos("기존단가"), altd.pos("매입가")).Locked = False
@@ -230,6 +233,7 @@ Partial Public Class SILSA
         conn.Open()
         comm = conn.CreateCommand
         Dim Reader As OleDbDataReader
+        Try
         With fpS
             For i = 0 To .RowCount - 1
                 번호 = util.drVAL(.Cells(i, altd.pos("경과일")).Text)
@@ -297,6 +301,10 @@ Partial Public Class SILSA
             bt전표발행.Enabled = True
             fp.Enabled = True
         End With
+        Finally
+            If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
+            conn.Close()
+        End Try
         Return True
     End Function
     Private Sub alty(sender As Object, e As EventArgs) Handles ctm현재고복사.Click
