@@ -60,11 +60,12 @@ Partial Public Class SILSA
 
         ' This query runs only when every yearly table in the range returned no row.
         Dim Sql2 As String = "select OMZSAMJANGA AS 매입단가 from ZADM.ZIABON01 "
-        Sql2 += " where OMZZADMBUSSDAT<=" & drLEFT(Pdate, 2)
-        Sql2 += " AND OMZMAT" & Pitemcode
+        Sql2 += " where OMZZADMBUSSDAT<= ?"
+        Sql2 += " AND OMZMAT=" & Pitemcode
         Dim da2 As OleDbDataAdapter
         Dim dt2 As DataTable
         da2 = New OleDbDataAdapter(Sql2, ParamConn)
+        da2.SelectCommand.Parameters.AddWithValue("?", If(Pdate, String.Empty))
         dt2 = New DataTable
         da2.Fill(dt2)
 
@@ -146,6 +147,7 @@ Partial Public Class SILSA
 
         Me.Cursor = Cursors.WaitCursor
         conn = New OleDbConnection(ConnStr)
+        Try
         conn.Open()
 
         거래처코드 = CInt(drVAL(lb거래처코드.Text, True))
@@ -239,7 +241,10 @@ Partial Public Class SILSA
         MsgBox("" & dt_header.DefaultView.Count & "")
         ' The screen is reloaded through altw, the same call bt자료호출_Click uses.
         altw()
+        Finally
+        conn.Close()
         Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
 
