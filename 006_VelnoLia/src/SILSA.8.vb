@@ -25,12 +25,12 @@ Partial Public Class SILSA
             ' The GROUP BY gives one row per distinct combination of the grouped columns, so
             ' several SILSB detail rows under one header become one row, with the smallest
             ' ZZZ_SILGO and ZZZ_TAEKJY.
-            sel = "SELECT SILGUBN, DBL_HONBU, DBL_CHASU,AA.ZZZ_IDSEQ,AA.ZZ_CHKBUN, CBODESCRIPT AS ZZZ_GUBUN, " &
+            sel = "SELECT SILGUBN, DBL_HONBU, DBL_CHASU,AA.ZZZ_IDSEQ,AA.ZZ_CHKBUN, AA.ZZ_ZJCODE, CBODESCRIPT AS ZZZ_GUBUN, " &
             "AA.ZZ_CHKYMD, min(ZZZ_SILGO)  AS ZZZ_SILGO , min(ZZZ_TAEKJY) AS ZZZ_TAEKJY FROM SILHD AA " &
             "INNER JOIN SILSB BB ON AA.ZZ_CHKYMD = BB.SILJONYMD AND AA.ZZ_SILGUBN = BB.SILGUBN AND AA.ZZZ_IDSEQ =BB.SIL_IDSEQ " &
             "INNER JOIN CODE CC ON AA.ZZZ_GUBUN = CC.CODECODE AND CC.codegubn = 'A021' " &
             "WHERE CC.codegubn = 'A021' AND AA.ZZ_CHKYMD BETWEEN " & b1 & " AND " & b2 &
-            " GROUP BY SILGUBN, DBL_HONBU, DBL_CHASU, AA.ZZZ_IDSEQ, AA.ZZ_CHKBUN, CBODESCRIPT, AA.ZZ_CHKYMD"
+            " GROUP BY SILGUBN, DBL_HONBU, DBL_CHASU, AA.ZZZ_IDSEQ, AA.ZZ_CHKBUN, AA.ZZ_ZJCODE, CBODESCRIPT, AA.ZZ_CHKYMD"
         End With
 
         Try
@@ -72,6 +72,7 @@ Partial Public Class SILSA
         ' The connection is opened only after confirmation, so every early return above leaves it
         ' closed.
         bdb.Open()
+        Try
 
         vnCust = CInt(util.drVAL(lb거래처코드.Text, True))
         Dim bda2 As OleDb.OleDbDataAdapter
@@ -113,7 +114,7 @@ Partial Public Class SILSA
                 vnRow = dvx.Find(mz2_idseq)
                 If vnRow > -1 Then
                     Dim mz2_chk As Integer = CInt(dvx(vnRow).Item("ZZ_CHKYMD"))
-                    cmd.CommandText = "update " & zz_CB & " set DBL_SILYMD =" & mz2_chk
+                    cmd.CommandText = "update " & zz_CB & " set DBL_SILYMD =" & mz2_chk & " where ZZZ_IDSEQ=" & mz2_idseq & " and DBL_CUSTOMER=" & vnCust
                 Else
                     cmd.CommandText = ""
                 End If
@@ -140,7 +141,7 @@ Partial Public Class SILSA
                 vnRow = dvx.Find(mz2_idseq)
                 If vnRow > -1 Then
                     Dim mz2_chk As Integer = CInt(dvx(vnRow).Item("ZZ_CHKYMD"))
-                    cmd.CommandText = "insert into " & zz_CB & " ( ZZ_ZJCODE,DBL_SILYMD ) values (" & mzz_zjcode & "," & mz2_chk
+                    cmd.CommandText = "insert into " & zz_CB & " ( ZZ_ZJCODE,DBL_SILYMD ) values (" & mzz_zjcode & "," & mz2_chk & ")"
                 Else
                     cmd.CommandText = "insert into " & zz_CB & " ( DBL_CUSTOMER,ZZ_ZJCODE,ZZZ_IDSEQ ) values (" & vnCust & "," & mzz_zjcode & "," & mz2_idseq & ")"
                 End If
@@ -155,7 +156,9 @@ Partial Public Class SILSA
 
         ' The log is written on the still-open connection, before Close.
         MainUt.F작업로그기록(bdb, "교차로그", "SILSA", False, "", 0, "실사자료 불러오기")
-        bdb.Close()
+        Finally
+            bdb.Close()
+        End Try
         MsgBox("실사자료 " & dtA.DefaultView.Count & "건 불러오기 작업완료되었습니다.")
 
         altw()
