@@ -200,6 +200,9 @@ Public Class SMS발송내역
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "{3205872}")
             ' Leaves before any query runs if the schema cannot be read.
+            conSMS.Close()
+            ctLMS.Close()
+            Me.Cursor = Cursors.Arrow
             Exit Sub
         End Try
         Try
@@ -213,6 +216,9 @@ Public Class SMS발송내역
             End With
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "{3205926}")
+            conSMS.Close()
+            ctLMS.Close()
+            Me.Cursor = Cursors.Arrow
             Exit Sub
         End Try
 
@@ -226,7 +232,7 @@ Public Class SMS발송내역
         ' replaced with one month after the local clock, so the pickers' end date is ignored.
         s접수년월일 = util.DTOC4(dt1.Value, False)
         s콘적 = util.DTOC4(dt2.Value, False)
-        If ck예약건만보기.Checked = True Then s콘적 = Now.AddMonths(1)
+        If ck예약건만보기.Checked = True Then s콘적 = util.DTOC4(Now.AddMonths(1), False)
         dtSMS = New DataTable
 
         ' Doubling single quotes lets the id sit inside a quoted SQL literal.
@@ -576,6 +582,7 @@ Public Class SMS발송내역
         conSMS.Open()
         Dim ctLMS As New OleDbConnection(Global.VelnoLia.config.LMSConnStr)
         ctLMS.Open()
+        Try
         Dim cmdSMS As OleDbCommand = conSMS.CreateCommand()
         cmdSMS.CommandText = "{3209760}"
 
@@ -638,6 +645,10 @@ Public Class SMS발송내역
         Me.F입력값변경(True)
 
         MsgBox("{3210068}", MsgBoxStyle.Information, "{3210088}" & SMS취소건수 & "{3210100}" & LMS요금건수 & "{3210114}" & LMS영상건수)
+        Finally
+            conSMS.Close()
+            ctLMS.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -663,7 +674,10 @@ Public Class SMS발송내역
         Catch ex As Exception
             MsgBox("{3210232}", MsgBoxStyle.Critical, "{3210274}")
             Return False
+        Finally
+            cn.Close()
         End Try
+        Return True
 
 
     End Function
