@@ -55,7 +55,7 @@ Partial Public Class SMS_kt
                 Dim 결과문자 As String = g_pKTPhone.GetData_SMSSend(결과번호, Ln, "결과문자")
                 Me.AddUserMsg("SMS번호부주소" & 주소번호 & "," & 결과문자)
             Next
-            If 총건수 >= 성공건수 Then Me.AddUserMsg("* e통신에서 현재 수신처에 어느님트웍도 설치하지않았습니다. (설치되어있지않은 수신처로 전송하였을 경우 건수인증후 반환됩니다..")
+            If 총건수 > 성공건수 Then Me.AddUserMsg("* e통신에서 현재 수신처에 어느님트웍도 설치하지않았습니다. (설치되어있지않은 수신처로 전송하였을 경우 건수인증후 반환됩니다..")
             If p_안서비스무단송신차단 = False Then MsgBox("송신완료")
         Else
             Me.AddUserMsg("0.[X,X]")
@@ -323,6 +323,7 @@ Partial Public Class SMS_kt
                     If 결과정상 = -1 Then Exit For
                 End If
             Next
+            SMSConn.Close()
             ' Shown whether the loop finished or stopped at a -1.
             SIGN("데이콤 전송끝", 2, "송신접수완료", True, False, True)
         End If
