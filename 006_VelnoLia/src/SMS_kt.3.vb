@@ -59,6 +59,7 @@ Partial Public Class SMS_kt
             HostConn.Close()
         Catch ex As Exception
             MsgBox("연결 체크 실패", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "데이터베이스 []")
+            HostConn.Close()
             Return False
         End Try
 
@@ -164,6 +165,7 @@ Partial Public Class SMS_kt
             RecCnt.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox("DB Update 중 장애 발생!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "MsgConn []")
+            MsgConn.Close()
             Return False
         End Try
         'lormelia_sms건수 테이블 재select 후 클래스변수 alyk 셋팅
@@ -317,12 +319,12 @@ Partial Public Class SMS_kt
             If fd.ShowDialog() = DialogResult.OK Then
                 If fd.FileName.Trim() <> "" Then
                     FarPoint.Win.Spread.Model.SpreadSerializer.SaveXml(fp, fd.FileName, True)
+                    ' The colours are reset only after the save completes.
+                    bt저장.BackColor = Color.Transparent : bt저장.ForeColor = Color.Black
                 End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        ' The colours are reset even when the dialog is cancelled or the save throws.
-        bt저장.BackColor = Color.Transparent : bt저장.ForeColor = Color.Black
     End Sub
 End Class
