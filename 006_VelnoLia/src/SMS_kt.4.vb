@@ -13,8 +13,8 @@ Dim ex As System.Exception
 
   With bt저장
    If .ForeColor.ToString = Color.White.ToString Then
-     If MsgBox("현재 변경된 데이터가 있습니다. 저장하지않고 계속진행하시겠습니까?", MsgBoxStyle.YesNo, "작업취소") = MsgBoxResult.Yes Then
-       Call 외부_파일제작_파일작성(___sender, ___e)
+     If MsgBox("현재 변경된 데이터가 있습니다. 저장하지않고 계속진행하시겠습니까?", MsgBoxStyle.YesNo, "작업취소") = MsgBoxResult.No Then
+       Exit Sub
      End If
    End If
   End With
@@ -24,17 +24,18 @@ Dim ex As System.Exception
   If dr = DialogResult.OK Then
    If ofd.FileName.Trim <> "" Then
     Try
-      ' OpenXml replaces the contents of fp with the chosen spreadsheet. A load error is only
-      ' shown in a message box, and the code below still runs.
+      ' OpenXml replaces the contents of fp with the chosen spreadsheet. A load error is
+      ' shown in a message box, and the routine then returns.
       FarPoint.Win.Spread.Model.SpreadSerializer.OpenXml(fp, ofd.FileName)
     Catch ex
       MsgBox(ex.Message)
+      Exit Sub
     End Try
    End If
   End If
 
   ' The column count is reset to the size of alyn.spFIELD and the save marker is cleared even when
-  ' the dialog was cancelled or the load failed. With an upper bound of 7, for example, the sheet
+  ' the dialog was cancelled. With an upper bound of 7, for example, the sheet
   ' gets 8 columns.
   fpS.ColumnCount = alyn.spFIELD.GetUpperBound(0) + 1
   bt저장.BackColor = Color.Transparent : bt저장.ForeColor = Color.Black
