@@ -13,8 +13,12 @@ Partial Public Class SMS_kt
         If MsgBox("CID거래처 전부 재생성 합니까", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         Dim d As OleDbCommand
         Dim c As New OleDbConnection(config.ConnStr) : c.Open()
-        d = c.CreateCommand() : d.CommandText = "delete from CID"
-        d.ExecuteNonQuery() : c.Close()
+        Try
+            d = c.CreateCommand() : d.CommandText = "delete from CID"
+            d.ExecuteNonQuery()
+        Finally
+            c.Close()
+        End Try
         ' The grid is cleared so it matches the now-empty table without another query.
         lstitem.RowCount = 0
 
@@ -96,8 +100,8 @@ Partial Public Class SMS_kt
         Dim xParams As String()
         Dim load_DT As New DataTable
 
-        ' Every query inner-joins CID on the customer code, so only customers that already have a
-        ' CID row can be found.
+        ' Every query left-joins CID on the customer code, so customers without a CID row are
+        ' found too.
         If config.XDB = "MSSQL" Then
             Dim check041 As String = ""
             Dim xxxphone As String = c발신전화
@@ -109,7 +113,7 @@ Partial Public Class SMS_kt
                 xxxphone = check041 & "/" & SUBS(c발신전화, ix + 1, 10000000)
             End If
             xQuery = "Select top 1 name,주소1,거래처번호 " & _
-                                   "from KTPMASTER inner join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
+                                   "from KTPMASTER left join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
                                    "where ( " & _
                                    " 거래처전화번호.전화번호=? or 거래처전화번호.전화번호 like ?  or" & _
                                    " 거래처전화번호.전화번호 like ? or 거래처전화번호.전화번호 like ? or" & _
@@ -140,7 +144,7 @@ Partial Public Class SMS_kt
             ' table.
             If load_DT.Rows.Count = 0 Then
                 xQuery = "Select top 1 name,주소1,거래처번호 " & _
-                                 "from KTPMASTER inner join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
+                                 "from KTPMASTER left join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
                                  "where ( " & _
                                  " 거래처전화번호.전화번호=? or 거래처전화번호.전화번호 like ?  or" & _
                                  " 거래처전화번호.전화번호 like ? or 거래처전화번호.전화번호 like ?)  "
@@ -162,7 +166,7 @@ Partial Public Class SMS_kt
             ' with no hyphen the prefix is empty and is compared with a zero-length slice.
             If o_앞번호 = drLEFT(tb강제지역번호.Text, o_앞번호.Length) Then
                 xQuery = "Select top 1 name,주소1,거래처번호 " & _
-                                    "from KTPMASTER inner join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
+                                    "from KTPMASTER left join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
                                     "where ( " & _
                                     " 거래처전화번호.전화번호 like ? or 거래처전화번호.전화번호 like ? or 거래처전화번호.전화번호 like ? or" & _
                                     " 거래처전화번호.전화번호 like ? or 거래처전화번호.전화번호 like ? or 거래처전화번호.전화번호 like ? or" & _
@@ -176,7 +180,7 @@ Partial Public Class SMS_kt
                                         "%" & o_조합번호 & "%", "%" & o_조합번호 & "%", "%" & o_변환번호 & "%"}
             Else
                 xQuery = "Select top 1 name,주소1,거래처번호 " & _
-                                  "from KTPMASTER inner join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
+                                  "from KTPMASTER left join CID on KTPMASTER.거래처번호=CID.거래처코드 inner join 거래처전화번호 on KTPMASTER.거래처번호=거래처전화번호.거래처코드 " & _
                                   "where ( " & _
                                   " 거래처전화번호.전화번호=? or 거래처전화번호.전화번호 like ?  or" & _
                                   " 거래처전화번호.전화번호 like ? or 거래처전화번호.전화번호 like ?)  "
