@@ -47,7 +47,11 @@ Partial Public Class SMS_kt
             fila = New OleDbDataAdapter("SELECT * FROM 거래처 WHERE 번호=" & SID, th_conx)
 
             DRS = New DataTable
-            fila.Fill(DRS)
+            Try
+                fila.Fill(DRS)
+            Catch
+                th_conx.Close() : alze = 0 : Throw
+            End Try
 
             Dim crow As DataRow
             Dim j2$, j3%
@@ -111,7 +115,7 @@ Partial Public Class SMS_kt
                 Catch ex As Exception
                     ' A failed query shows its message and leaves the method, so the grid keeps
                     ' its earlier rows.
-                    Me.Cursor = Cursors.Arrow : MsgBox(ex.Message) : Return
+                    th_conx.Close() : alze = 0 : Me.Cursor = Cursors.Arrow : MsgBox(ex.Message) : Return
                 End Try
                 ' Stops scanning older years once the cap is reached.
                 If DRS2.Rows.Count >= MaxRegNum Then Exit For
@@ -257,8 +261,8 @@ Partial Public Class SMS_kt
         MyDblTag = CInt(drVAL(lstitem.Cells(lrow, 4).Text, True))
         If MyDblTag = 0 Then Exit Sub
         Dim Name As String = sender.Name.ToString
-        ' The sender's name chooses the sheet kind: 8 or 6.
-        If Name = "a입력ITEM변환" Then a = 8 Else If Name = "a판매ITEM변환" Then a = 6
+        ' The sender chooses the sheet kind: 8 or 6.
+        If sender Is bt주문서입력 Then a = 8 Else If sender Is bt견적입력 Then a = 6
         ' An open entry form found by this title is reused; otherwise a new TIOSHEET is built for
         ' the kind and item.
         ptp = F폼존재("전표입력", "[" & aComKind원본(a - 1) & "]")
