@@ -81,7 +81,7 @@ Partial Public Class SMS_kt
             Case -100303
                 Return "로그인 아이디로 차단 되어 있는 경우"
             Case -200102
-                Return "지역매체 사용자로 로그인했습니다." & nSebu
+                Return "서비스에 등록되지 않은 사용자" & nSebu
             Case -210102
                 Return "사용이 불가한 사용자(전화번호, 혹은 아이디 사용불가)"
             Case Else
@@ -266,20 +266,27 @@ Partial Public Class SMS_kt
                 ' encoding, and then both the stream and the socket are closed.
                 Dim socket As Socket = listener.AcceptSocket()
                 Dim ns As NetworkStream = New NetworkStream(socket)
-                Dim byt_Data As Byte()
-                byt_Data = System.Text.Encoding.Default.GetBytes(g_CID_Snapshot_Data)
-                ns.Write(byt_Data, 0, byt_Data.Length)
-                ns.Flush()
-                ns.Close()
-                socket.Close()
-                AddUserMsg("SocketHost Sent = " & g_CID_Snapshot_Data)
+                Try
+                    Dim byt_Data As Byte()
+                    byt_Data = System.Text.Encoding.Default.GetBytes(g_CID_Snapshot_Data)
+                    ns.Write(byt_Data, 0, byt_Data.Length)
+                    ns.Flush()
+                    AddUserMsg("SocketHost Sent = " & g_CID_Snapshot_Data)
+                Catch ioEx As System.IO.IOException
+                    AddUserMsg("SocketHost Send Failed " & ioEx.Message)
+                Finally
+                    ns.Close()
+                    socket.Close()
+                End Try
             End While
         Catch ex As SocketException
             ' 10048 is the Winsock "address already in use" code, raised when a second host tries
-            ' to take port 8000 on this machine; other socket errors end the host without any
-            ' message.
+            ' to take port 8000 on this machine; other socket errors end the host with their
+            ' error code logged.
             If ex.ErrorCode = 10048 Then
                 AddUserMsg("소켓은 한번만 물릴 수 있습니다.")
+            Else
+                AddUserMsg("SocketHost Close " & ex.ErrorCode)
             End If
         End Try
     End Sub
@@ -296,10 +303,15 @@ Partial Public Class SMS_kt
             Dim myReadBuffer(128) As Byte
             Dim numberOfBytesRead As Integer
 
-            ' Reads one block of at most 128 bytes from the host and decodes it with the same
-            ' default encoding the host used.
+            ' Reads blocks of at most 128 bytes until the host closes the stream and decodes the
+            ' bytes read with the same default encoding the host used.
+            Dim msRead As New System.IO.MemoryStream()
             numberOfBytesRead = ns클라이언트.Read(myReadBuffer, 0, 128)
-            Replay = System.Text.Encoding.Default.GetString(myReadBuffer)
+            Do While numberOfBytesRead > 0
+                msRead.Write(myReadBuffer, 0, numberOfBytesRead)
+                numberOfBytesRead = ns클라이언트.Read(myReadBuffer, 0, 128)
+            Loop
+            Replay = System.Text.Encoding.Default.GetString(msRead.ToArray())
             AddUserMsg("SocketClient Received = " & Replay & "->ascii:")
             ' Only a change in the received text triggers a reload of the call list; the new text
             ' then becomes the stored snapshot, so an identical later broadcast is ignored.
