@@ -41,6 +41,9 @@ Partial Public Class SMS_kt
                     Case Color.White.ToString
                         If MsgBox("수신처정보가 저장되지 않았습니다...종료하시겠습니까?", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
                             bt저장_Click(sender, e)
+                        Else
+                            e.Cancel = True
+                            Exit Sub
                         End If
                 End Select
             End If
@@ -95,7 +98,7 @@ Partial Public Class SMS_kt
         strDEF = strDEF + drSTR(Me.Top, 5)
         strDEF = strDEF + drSTR(Me.Left, 5)
 
-        If cfgOLD_Size_fpFEE_S_ColWidth <> strDEF Then
+        If cfgOLD_Size_Form <> strDEF Then
             cfg(cfgLOC_Size_Form, strDEF)
         End If
 
@@ -405,11 +408,14 @@ Partial Public Class SMS_kt
             ' A fresh OLE DB connection is opened for each send, handed to F송신 and closed
             ' afterwards. The returned code is turned into text by MainUt.SMS오류메시지.
             Connection = New OleDbConnection(SMSConnStr)
-            Connection.Open()
+            Try
+                Connection.Open()
 
-            n송신결과 = F송신(Connection, tb휴대폰번호.Text, tb수신처메모.Text, tb비고사항메모.Text, "", "", "")
-
-            Connection.Close()
+                n송신결과 = F송신(Connection, tb휴대폰번호.Text, tb수신처메모.Text, tb비고사항메모.Text, "", "", "")
+            Finally
+                Connection.Close()
+                Connection.Dispose()
+            End Try
 
             '새오류코드적용
             SIGN(MainUt.SMS오류메시지(n송신결과), 1, , True, False, True)
