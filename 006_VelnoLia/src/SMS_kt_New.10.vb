@@ -136,6 +136,7 @@ Partial Public Class SMS_kt_New
         Dim 창 As New SMS_kt_문자리스트
         창.AxKTPCBizX1 = Me.AxKTPCBizX1
         창.ShowDialog()
+        창.Dispose()
     End Sub
 #End Region
 
