@@ -7,9 +7,6 @@ Partial Public Class SMS_kt_New
     Private Sub 폼종료시(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         WindowState = FormWindowState.Normal
 
-        Noti_CID.Visible = False
-        Noti_CID.Dispose()
-
         If TabControl1.Enabled Then
             If TabControl1.SelectedIndex = 1 Then
                 ' The save button's text color is compared with white by string form; only then,
@@ -65,6 +62,9 @@ Partial Public Class SMS_kt_New
             End If
             AxKTPCBizX1.Logout()
         End If
+
+        Noti_CID.Visible = False
+        Noti_CID.Dispose()
     End Sub
 
     Private Sub 폼로드시(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -92,10 +92,10 @@ Partial Public Class SMS_kt_New
         bt주문서입력.Visible = CONFIG.ChkPass("주문입력수정", 8, "")
 
         cb읽을날짜수.Items.Clear()
-        ' Adds 33 items for -1 through 31. Index 0 is relabeled "오늘" and index 1 (built as "0일전")
-        ' becomes yesterday, so from index 2 on the label reads one day less than the index, e.g.
-        ' index 5 shows "4일전".
-        For iT = -1 To 31
+        ' Adds 33 items for 0 through 32. Index 0 is relabeled "오늘" and index 1 (built as "1일전")
+        ' becomes yesterday, so from index 2 on the label reads the same number of days as the
+        ' index, e.g. index 5 shows "5일전".
+        For iT = 0 To 32
             cb읽을날짜수.Items.Add(iT & "일전")
 
         Next
@@ -395,14 +395,14 @@ Partial Public Class SMS_kt_New
             Dim s메시지 As String = CStr(arr메시지(i))
             iResult = F안서비스SMS송신프로세스(c수신번호, s메시지)
             F에러리포트(c수신번호 & "/" & s메시지 & "/" & CStr(iResult), "SMS 송신 기록", False)
-            ' With three parts the notice appears after parts 0 and 1 but not after the last.
-            If i < arr메시지.Count - 1 And arr메시지.Count >= 2 Then
-                SIGN("다음 메시지를 이어서 전송합니다", 2, "연속전송", True, False, True)
-            End If
             ' A result of -1 stops the remaining parts; the last code is returned, and an empty
             ' list returns 0.
             If iResult = -1 Then
                 Exit For
+            End If
+            ' With three parts the notice appears after parts 0 and 1 but not after the last.
+            If i < arr메시지.Count - 1 And arr메시지.Count >= 2 Then
+                SIGN("다음 메시지를 이어서 전송합니다", 2, "연속전송", True, False, True)
             End If
         Next
 
