@@ -300,6 +300,7 @@ Partial Public Class SMS_kt_New
             dblDB현재시간 = CType(cmd.ExecuteScalar(), DateTime)
             RCONN.Close()
         Catch ex As Exception
+            RCONN.Close()
             MsgBox("송신건수의 재계산 중 오류발생" & vbCrLf & "송신건수는 표시될 수 없습니다.", MsgBoxStyle.Critical, "문자메시지 송신건수의 재계산 오류")
 
             Return False
@@ -313,7 +314,7 @@ Partial Public Class SMS_kt_New
         If dblDBSetting시간 < "20100101" Then dblDBSetting시간 = "20100101"
 
 
-        Dim dbl재계산시작시간 As DateTime = CType("20060801", DateTime)
+        Dim dbl재계산시작시간 As DateTime = DateTime.ParseExact(dblDBSetting시간, "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
         '테이블 조인 문자열
         Dim str테이블조인문구 As String = " (select " & Me.amgc & " from smsbox where userCode not in ('_ALERT','_XMS','_MMS','_NEW') and recordData like '___Y%') as a"
 
@@ -437,11 +438,12 @@ Partial Public Class SMS_kt_New
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            xConn空.Close()
             MsgBox("SMS권한 테이블의 발송건수의 갱신 중 오류발생 오류" & vbCrLf & vbCrLf & "체크하여 주시기 바랍니다.", MsgBoxStyle.Critical, "문자메시지 발신권한의 발송건수 갱신중 오류발생")
             Return False
         End Try
 
-        Dim Da要 As New OleDbDataAdapter("select * from 문자송수신권한 where 권한보유건수 =" & intID, xConn空)
+        Dim Da要 As New OleDbDataAdapter("select * from 문자송수신권한 where SMS권한ID =" & intID, xConn空)
         Me.amgb = New DataTable()
         Da要.Fill(amgb)
 
