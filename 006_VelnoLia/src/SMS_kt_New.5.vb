@@ -197,15 +197,15 @@ Partial Public Class SMS_kt_New
                 If fd.ShowDialog = DialogResult.OK Then
                     ' A blank file name is skipped. Any exception from the dialog or the save is
                     ' reported in a message box, not raised further.
-                    If fd.FileName.Trim <> "" Then FarPoint.Win.Spread.Model.SpreadSerializer.SaveXml(fp, fd.FileName, True)
+                    If fd.FileName.Trim <> "" Then
+                        FarPoint.Win.Spread.Model.SpreadSerializer.SaveXml(fp, fd.FileName, True)
+                        ' Runs only after the save completed, so the unsaved mark is cleared here.
+                        bt저장.BackColor = Color.Transparent : bt저장.ForeColor = Color.Black
+                    End If
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
-
-            ' Runs whether the dialog was confirmed or cancelled, or the save failed, so the
-            ' unsaved mark is always cleared here.
-            bt저장.BackColor = Color.Transparent : bt저장.ForeColor = Color.Black
         End If
     End Sub
 
