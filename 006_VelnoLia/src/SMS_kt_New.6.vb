@@ -10,7 +10,7 @@ Partial Public Class SMS_kt_New
     Dim nLOGTYPE As Integer
     Dim sLOGPOT As String
     ''' <summary>
-    ''' Taken from column 4 of the clicked row; 0 means no customer is linked, and the click handler
+    ''' Taken from column 1 of the clicked row; 0 means no customer is linked, and the click handler
     ''' then clears the customer panel instead of calling amim.
     ''' </summary>
     Dim nSMSH_CUSTH As Integer
@@ -47,7 +47,7 @@ Partial Public Class SMS_kt_New
             MessageBox.Show("입력된 전화번호자리수를 확인요망")
             Exit Sub
         End If
-        Dim onTel As String = cb등록전화.SelectedItem.ToString
+        Dim onTel As String = If(cb등록전화.SelectedItem Is Nothing, "", cb등록전화.SelectedItem.ToString)
         If onTel.Length < 8 Then
             MessageBox.Show("전화번호형식  입력")
             Exit Sub
@@ -220,18 +220,18 @@ Partial Public Class SMS_kt_New
     End Sub
 
     ''' <summary>
-    ''' Copies the clicked row into the phone, dial and memo boxes. FpItem_CellClick reads column 1
-    ''' as the phone and column 4 as the customer id, so these must match how CID읽기DB fills the
+    ''' Copies the clicked row into the phone, dial and memo boxes. FpItem_CellClick reads column 5
+    ''' as the phone and column 1 as the customer id, so these must match how CID읽기DB fills the
     ''' grid.
     ''' </summary>
     Private Sub FpItem_CellClick(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles FpItem.CellClick
         If lstitem.RowCount = 0 Then Exit Sub
         Dim nr As Integer
         nr = e.Row
-        nSMSH_CUSTH = CInt(util.drVAL(lstitem.Cells(nr, 4).Text, True))
-        sMOBILE_TEL_1 = lstitem.Cells(nr, 1).Text
-        tb휴대폰번호.Text = lstitem.Cells(nr, 1).Text
-        tb전화걸기1.Text = lstitem.Cells(nr, 1).Text
+        nSMSH_CUSTH = CInt(util.drVAL(lstitem.Cells(nr, 1).Text, True))
+        sMOBILE_TEL_1 = lstitem.Cells(nr, 5).Text
+        tb휴대폰번호.Text = lstitem.Cells(nr, 5).Text
+        tb전화걸기1.Text = lstitem.Cells(nr, 5).Text
         tb수신처메모.Text = lstitem.Cells(nr, 3).Text
 
         ' No customer: reset the selection and empty the recent-deals grid so nothing stale stays
