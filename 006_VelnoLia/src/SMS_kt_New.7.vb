@@ -106,7 +106,7 @@ Partial Public Class SMS_kt_New
         ccn = New OleDbConnection(ConnStr)
         ccn.Open()
         ctb = New DataTable
-        Dim eqExpn As String = "or 유선전1="
+        Dim eqExpn As String = ""
 
         '*Station에서 발신된 전화번호는 [지역번호+순화번호]다.
         If XDB = "CTM_2020" Then
@@ -204,7 +204,7 @@ Partial Public Class SMS_kt_New
 
         '조건에 맞는 상호가 있다면...
         If ctb.Rows.Count > 0 Then
-            c상호명 = ctb.Rows(0)("상호")
+            c상호명 = ctb.Rows(0)("상호").ToString()
             ' With no match c고객ID keeps the Integer default 0 and c상호명 stays empty, so the log row
             ' stores 0 and a blank name.
             c고객ID = ctb.Rows(0)("ID")
@@ -245,13 +245,15 @@ Partial Public Class SMS_kt_New
         ccn = New OleDbConnection(ConnStr)
         ccn.Open()
 
-        ccm = ccn.CreateCommand()
-        ' Removes every suSMS row with no filter. This is outside any Try, so a failure here stops
-        ' the sub before the grid is emptied.
-        ccm.CommandText = "DELETE FROM suSMS"
-        ccm.ExecuteNonQuery()
-
-        ccn.Close()
+        Try
+            ccm = ccn.CreateCommand()
+            ' Removes every suSMS row with no filter. A failure here stops the sub before the grid
+            ' is emptied.
+            ccm.CommandText = "DELETE FROM suSMS"
+            ccm.ExecuteNonQuery()
+        Finally
+            ccn.Close()
+        End Try
         '--------------------------------------------------------
         lstitem.RowCount = 0
     End Sub
