@@ -20,7 +20,6 @@ Partial Public Class SMS_kt_New
     Private Sub amim(ByVal 거래처번호 As Integer)            '20120406 SUB
         If 거래처번호 = 0 Then Exit Sub
         If amgu = 거래처번호 Then Exit Sub
-        amgu = 거래처번호
 
         Dim adt As OleDb.OleDbDataAdapter
         Dim da As String
@@ -35,9 +34,14 @@ Partial Public Class SMS_kt_New
         Const amax = 100                            '20120810 50에서 100으로 변경
         dc = New OleDb.OleDbConnection(ConnStr)
         dc.Open()
-        adt = New OleDb.OleDbDataAdapter("select top 1 프리束거래처,프리束수신처 from amap where 프리束寬=" & 거래처번호, dc)
+        adt = New OleDb.OleDbDataAdapter("select top 1 * from amap where 프리束寬=" & 거래처번호, dc)
         dt = New DataTable
-        adt.Fill(dt)
+        Try
+            adt.Fill(dt)
+        Catch
+            dc.Close()
+            Throw
+        End Try
         If dt.Rows.Count > 0 Then
             Dim dr As DataRow = dt.Rows(0)
             lb선택거래처.Text = NullToStr(dr("프리束거래처"))   '씰채널
@@ -89,6 +93,7 @@ Partial Public Class SMS_kt_New
                 ' A failed query restores the cursor, shows the error and leaves without
                 ' filling the grid, so rows already read from newer years are not shown.
                 Me.Cursor = Cursors.Arrow
+                dc.Close()
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
@@ -108,8 +113,8 @@ Partial Public Class SMS_kt_New
             arow = r
             ' Read once per row; f and i are reused below to find the other party of the
             ' order.
-            B수신처 = CInt(drv("프리束수신처"))
-            B거래처 = CInt(drv("프리束거래처"))
+            B수신처 = If(IsDBNull(drv("프리束수신처")), 0, CInt(drv("프리束수신처")))
+            B거래처 = If(IsDBNull(drv("프리束거래처")), 0, CInt(drv("프리束거래처")))
             f = CInt(drv("昑사고뉴"))
             i = CInt(drv("昑사고뉴面"))
             da = CStr(drv("프리束앓"))
@@ -154,6 +159,7 @@ Partial Public Class SMS_kt_New
             Fp최근거래S.AddSelection(0, 0, 1, 1)
             Fp최근거래S.SetActiveCell(0, 0)
         End If
+        amgu = 거래처번호
         Me.Cursor = Cursors.Arrow
     End Sub
 
