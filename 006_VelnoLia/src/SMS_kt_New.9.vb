@@ -221,7 +221,6 @@ Handles ctm추가.Click
             frm.ShowDialog()
             ' Only an OK result keeps the customer and passes the number to amim.
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
-                frm.ShowDialog()
                 '거래처 선택
                 amim(nSelectRO)
             Else
