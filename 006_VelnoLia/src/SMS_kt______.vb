@@ -27,7 +27,7 @@ Public Class SMS_kt_문자리스트
             Return
         End If
 
-        If absList Is Nothing Then
+        If absList.Length = 0 Then
             MessageBox.Show("Empty list returned!!")
             Return
         End If
@@ -85,7 +85,7 @@ Public Class SMS_kt_문자리스트
             Return
         End If
 
-        If smsList Is Nothing Then
+        If smsList.Length = 0 Then
             MessageBox.Show("Empty list returned!!")
             Return
         End If
