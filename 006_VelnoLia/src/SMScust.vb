@@ -264,6 +264,8 @@ Public Class SMScust
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "오류입니다.")
             ' If the table list cannot be read, the message is shown and nothing is queried or
             ' shown.
+            connect.Close()
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End Try
 
@@ -352,8 +354,9 @@ Public Class SMScust
                 Else
                     fpS.Cells(J, iFP.pos("결과", True, True)).Text = "실패"
                 End If
-                ' ErrorCode is converted to an integer and MainUt.SMS오류메시지 supplies the text.
-                fpS.Cells(J, iFP.pos("에러메세지", True, True)).Text = MainUt.SMS오류메시지(CInt(util.NullToStr(.Item("ErrorCode"))))
+                ' A non-empty ErrorCode is converted to an integer and MainUt.SMS오류메시지 supplies the
+                ' text; an empty one (a pending message) leaves the cell blank.
+                If util.NullToStr(.Item("ErrorCode")) <> "" Then fpS.Cells(J, iFP.pos("에러메세지", True, True)).Text = MainUt.SMS오류메시지(CInt(util.NullToStr(.Item("ErrorCode"))))
 
                 ' Every row that did not succeed, including "일반오류" rows, is drawn in red.
                 If fpS.Cells(J, iFP.pos("결과", True, True)).Text <> "성공" Then
