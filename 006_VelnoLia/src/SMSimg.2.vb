@@ -65,7 +65,7 @@ Partial Public Class SMSimg
                 bt목록저장_Click(sender, e)
             End If
         End If
-        If m그리드열수 <> Fp메시지S.ActiveRowIndex Then
+        If m그리드초기열 <> Fp메시지S.ActiveRowIndex Then
             cfg("그리드초기열", Fp메시지S.ActiveRowIndex)
         End If
 
@@ -282,13 +282,16 @@ Partial Public Class SMSimg
         End If
 
         SMSConn = New OleDb.OleDbConnection(config.SMSConnStr)
-        SMSConn.Open()
         LMSConn = New OleDb.OleDbConnection(config.LMSConnStr)
-        LMSConn.Open()
+        Try
+            SMSConn.Open()
+            LMSConn.Open()
 
-        n결과 = F송신(tb휴대폰번호.Text, tb수신처메모.Text, tb비고사항메모.Text, "", "", "", str)
-        SMSConn.Close()
-        LMSConn.Close()
+            n결과 = F송신(tb휴대폰번호.Text, tb수신처메모.Text, tb비고사항메모.Text, "", "", "", str)
+        Finally
+            SMSConn.Close()
+            LMSConn.Close()
+        End Try
         ' The code from F송신 is turned into a user message by SMS오류메시지.
         SIGN(SMS오류메시지(n결과), 1, "", True, False, True)
     End Sub
@@ -443,7 +446,7 @@ Partial Public Class SMSimg
 
         ' REGDATE is filled by the database's now(), not by a parameter.
         comm.CommandText = "INSERT INTO data1(" & str & "tel_phone,callBack,MSG_ORG,MSG_ARRAY,MSG_SND,MSG_RSV,MSG_OUT,MSG_MMS,MSG_SMS,REGDATE)" & _
-        " VALUES (?," & _
+        " VALUES (" & StrIF(dt예약일시.Checked, "?,", "") & "?," & _
         "?,?,?,?," & _
         "?,?,?,?,now())"
 
