@@ -39,10 +39,10 @@ Partial Public Class SMSimg
 
         If dt예약일시.Checked Then
             lcmd.Parameters("발송일시").Value = dt예약일시.Value
-            c발송시간 = "예약발송"
+            c발송시간 = "?"
         Else
             ' When no schedule is checked, the send-time column takes the database's own now() as
-            ' literal SQL, and the remaining nine columns are bound to parameters.
+            ' literal SQL, and the remaining eight columns are bound to parameters.
             c발송시간 = "now()"
         End If
 
@@ -60,7 +60,7 @@ Partial Public Class SMSimg
 
         lcmd.CommandText = "insert into MSGTRAN20(발신시간,제목,발신전화번호,수신전화번호,전달내용,논리팩스번호,비고사항,거래처,XCPU) values(" _
     + c발송시간 _
-    + ",?,?,?,?,?,?,?,?,?)"
+    + ",?,?,?,?,?,?,?,?)"
 
         Try
             lcmd.ExecuteNonQuery()
@@ -220,7 +220,7 @@ Partial Public Class SMSimg
             ' n건수 is a zero-based row index, so one is added to show a one-based position.
             If MsgBox("총 " & n건수 + 1 & "번째 목록에서 " _
             & n중복건수 & "건의 중복송신대기 행이 존재합니다, 송신자목록에서 직, 간접연락자등이 순서상 나중에 존재했다면 간접연락자 대기분이 직접연락자에서 늦게 송신되며, 주석입력시 덮어씌여지게 됩니다" _
-           & vbCrLf & "계속 진행하시겠습니까?", MsgBoxStyle.YesNo, "경고") = MsgBoxResult.Yes Then Exit Sub
+           & vbCrLf & "계속 진행하시겠습니까?", MsgBoxStyle.YesNo, "경고") = MsgBoxResult.No Then Exit Sub
         End If
 
 
@@ -233,6 +233,7 @@ Partial Public Class SMSimg
 
         SMSConn = New OleDbConnection(config.SMSConnStr)
         SMSConn.Open()
+        Try
 
         LMSConn = New OleDbConnection(config.LMSConnStr)
         LMSConn.Open()
@@ -254,9 +255,10 @@ Partial Public Class SMSimg
                 If n리턴값 = -1 Then Exit For
             End If
         Next i
-
-        SMSConn.Close()
-        LMSConn.Close()
+        Finally
+            SMSConn.Close()
+            If LMSConn IsNot Nothing Then LMSConn.Close()
+        End Try
 
         util.SIGN("전송완료", 2, "알림", True, False, True)
 
