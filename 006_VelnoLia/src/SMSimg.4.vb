@@ -45,7 +45,7 @@ Partial Public Class SMSimg
         ' Running weighted total; all six count queries add into it, so their order does not
         ' change the result.
         Dim l총발송건수 As Integer
-        ' Table names from both databases' schemas are appended here; a monthly table is queried
+        ' Table names from the current database's schema are held here; a monthly table is queried
         ' only when its name is in this list, so months without a table are skipped rather than
         ' failing the query.
         Dim arr쿼리대상 As New ArrayList
@@ -82,6 +82,8 @@ Partial Public Class SMSimg
             sqlCnn.Close()
 
         Catch ex As Exception
+            sqlCnn.Close()
+            sqlCnn2.Close()
             MsgBox("연결에 실패하였습니다", MsgBoxStyle.Critical, "")
             Return False
         End Try
@@ -148,13 +150,15 @@ Partial Public Class SMSimg
             '사용되는 년월 테이블을 검색
             Dim SchemaTable As DataTable = sqlCnn3.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, _
                                                         New Object() {Nothing, Nothing, Nothing, "TABLE"})
-            ' Appends the LMS database's table names so the loops below can test for monthly
+            ' Replaces the list with the LMS database's table names so the loops below can test for monthly
             ' tables there.
+            arr쿼리대상.Clear()
             For I As Integer = 0 To SchemaTable.Rows.Count - 1
                 arr쿼리대상.Add(SchemaTable.Rows(I).ItemArray(2).ToString)
             Next I
             '========================================
         Catch ex As Exception
+            sqlCnn3.Close()
             MsgBox("연결에 실패하였습니다", MsgBoxStyle.Critical, "")
             Return False
         End Try
@@ -316,6 +320,7 @@ Partial Public Class SMSimg
         Try
             Cm.ExecuteNonQuery()
         Catch ex As Exception
+            sqlCnn2.Close()
             MsgBox("발송건수 갱신에 실패하였습니다", MsgBoxStyle.Critical, "")
             Return False
         End Try
