@@ -68,8 +68,8 @@ Partial Public Class SMSimg
             nL = L - L_w
             L = L - nL
 
-            ' The caption count is the character length of the filled text (ss1.Length).
-            MsgBox(ss1, MsgBoxStyle.Information, "---[ 전달내용보기:" & ss1.Length & " 바이트 ]---")
+            ' The caption count is the byte length of the filled text, line breaks not counted.
+            MsgBox(ss1, MsgBoxStyle.Information, "---[ 전달내용보기:" & L & " 바이트 ]---")
 
 
         End If
@@ -94,15 +94,13 @@ Partial Public Class SMSimg
         Try
             If odlg.ShowDialog() = DialogResult.OK AndAlso odlg.FileName.Trim <> "" Then
                 FarPoint.Win.Spread.Model.SpreadSerializer.SaveXml(fp, odlg.FileName, True)
+                ' White border means saved. Deletions and cell edits turn it red (#FC1500), and this line
+                ' sets it white again after a successful write.
+                bt목록저장.FlatAppearance.BorderColor = Color.White
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-
-
-        ' White border means saved. Deletions and cell edits turn it red (#FC1500), and this line
-        ' sets it white again after the dialog closes.
-        bt목록저장.FlatAppearance.BorderColor = Color.White
 
     End Sub
 
@@ -189,7 +187,7 @@ Partial Public Class SMSimg
 
     ''' <summary>
     ''' Preview for a single recipient: the 환자명 and 비고 tags come from the memo boxes, and the
-    ''' recipient sheet is not read. The caption shows ss.Length.
+    ''' recipient sheet is not read. The caption shows the byte length, line breaks not counted.
     ''' </summary>
     Private Sub bt1건미리보기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt1건미리보기.Click
 
@@ -211,7 +209,7 @@ Partial Public Class SMSimg
         nL = L - L_w
         L = L - nL
 
-        MsgBox(ss, MsgBoxStyle.Information, "---[ 전달내용보기:" & ss.Length & " 바이트 ]---")
+        MsgBox(ss, MsgBoxStyle.Information, "---[ 전달내용보기:" & L & " 바이트 ]---")
 
     End Sub
 #End Region
@@ -554,6 +552,7 @@ Partial Public Class SMSimg
         End If
 
         dlg.Close()
+        dlg.Dispose()
     End Sub
 
     ''' <summary>
