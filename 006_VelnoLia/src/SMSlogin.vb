@@ -251,6 +251,7 @@ Public Class SMSlogin
         Dim sqlStr As String = ""
         Dim dAdapt As OleDb.OleDbDataAdapter
         Dim dscnn As New OleDb.OleDbConnection(config.HostConnStr)
+        Try
         dscnn.Open()
         sqlStr = "SELECT 군번, 주민번호, 식별번호, sms로그인횟수,sms아이디, sms패스워드 FROM 사용자 WHERE 상급부대=? AND 사번=? AND sms아이디=? AND sms패스워드=?"
         dAdapt = New OleDb.OleDbDataAdapter(sqlStr, dscnn)
@@ -288,6 +289,9 @@ Public Class SMSlogin
                 Exit Sub
             End If
         End If
+        Finally
+            dscnn.Dispose()
+        End Try
     End Sub
 #End Region
 
@@ -326,7 +330,9 @@ Public Class SMSlogin
     Private Sub KeyUp_handler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Select Case e.KeyCode
             Case Keys.Enter
-                bt확인_Click(sender, e)
+                If Not (Me.ActiveControl Is tb아이디 OrElse Me.ActiveControl Is bt확인) Then
+                    bt확인_Click(sender, e)
+                End If
             Case Keys.Escape
                 bt액트_Click(sender, e)
         End Select
