@@ -119,6 +119,7 @@ Public Class SMSman
             ' text starts with year and month, the result is the first day of the current month.
             dt1.Value = CTOD(util.drLEFT(DTOC(x서버시계, False, 0), 8) & "01")
             ck완료로그.Checked = True
+            bt삭제.Enabled = False
         End If
         '///지원USER
         If Not xJIGWON = "ADMIN01" AndAlso Not xJIGWON = "ADMIN02" Then
@@ -433,6 +434,7 @@ Public Class SMSman
         '/////////////////////////
         Dim SMSconn As New OleDb.OleDbConnection(SMSConnStr)
         SMSconn.Open()
+        Try
         '/////////////////////////
         Dim command As OleDb.OleDbCommand = SMSconn.CreateCommand
 
@@ -455,7 +457,9 @@ Public Class SMSman
             Next
         End If
         ' The reload runs after the connection has closed, so the grid shows what remains.
-        SMSconn.Close()
+        Finally
+            SMSconn.Close()
+        End Try
         '/////////////////////////
         Call F화면조회()
 
