@@ -16,7 +16,13 @@ Partial Module SOS2
         cn.CommandText = Sql
         ' ExecuteScalar reads the first row's first column. An empty table gives Nothing, which
         ' CInt turns into 0, so it takes the Else branch.
-        Dim Rev As Integer = CInt(cn.ExecuteScalar())
+        Dim Rev As Integer
+        Try
+            Rev = CInt(cn.ExecuteScalar())
+        Finally
+            cn.Dispose()
+            dbport.Close()
+        End Try
         If Rev = 700 Then
             dbport.Close()
             Return True
