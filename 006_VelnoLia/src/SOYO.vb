@@ -355,12 +355,13 @@ Public Class SOYO
                 ' A nonzero variant index restricts component rows to the BP처리 value equal to that
                 ' index; index 0 adds no variant condition.
                 If cb다중BOM.SelectedIndex = 0 Then
-                    strTEMP = " AND "
+                    strTEMP = ""
                 Else
                     strTEMP = "AND BP처리 = " & CStr(cb다중BOM.SelectedIndex)
                 End If
 
 
+                Try
                 con.Open()
 
                 ds단가 = New DataSet
@@ -442,8 +443,10 @@ Public Class SOYO
                 Loop
                 ' After this point all data comes from the in-memory views and the stock table, so
                 ' no connection is held while sheets are built.
-                r.Close()
-                con.Close()
+                Finally
+                    If r IsNot Nothing Then r.Close()
+                    con.Close()
+                End Try
 
                 ' No products survived the filter, so no window is opened.
                 If al부품.Count = 0 Then
@@ -503,14 +506,14 @@ Public Class SOYO
                     ' afterwards; each sheet's own titles are kept in a복수쉬트Title.
                     fp.SubTitle = New String() {
                         p부품수TMP,
-                        "" & util.TRA(CDec(tb생산수량.Text), config.xxPICEA, "", -1, -1),
+                        "" & util.TRA(CDec(util.drVAL(tb생산수량.Text, True)), config.xxPICEA, "", -1, -1),
                         "" & util.TRA(CDec(al부품(nCnt)(3)), config.xxPICEA, "", -1, -1)
                     }
 
                     Dim arry(3) As String
                     arry(0) = fp.Title
                     arry(1) = p부품수TMP
-                    arry(2) = "" & util.TRA(CDec(tb생산수량.Text), config.xxPICEA, "", -1, -1)
+                    arry(2) = "" & util.TRA(CDec(util.drVAL(tb생산수량.Text, True)), config.xxPICEA, "", -1, -1)
                     arry(3) = "" & util.TRA(CDec(al부품(nCnt)(3)), config.xxPICEA, "", -1, -1)
                     fp.a복수쉬트Title.Add(arry)
 
@@ -1095,6 +1098,10 @@ Public Class SOYO
         ' An item with no rows shows a message and opens no window.
         If dt.Rows.Count = 0 Then
             con.Close()
+            For k As Integer = config.al독립폼.Count - 1 To 0 Step -1
+                If config.al독립폼(k)(0) Is fp Then config.al독립폼.RemoveAt(k)
+            Next
+            fp.Dispose()
             Me.Cursor = Cursors.Arrow
             util.SIGN("", 2, "", True, False, True)
             Exit Sub
