@@ -215,7 +215,7 @@ Partial Public Class Schedule
         Fp반복S.DefaultStyle.CellType = ty1
         Fp반복S.DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp반복S.DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
-        FpDay.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
+        Fp반복.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
         '
         Fp반복S.Columns(w시간구분).CellType = ty2
         Fp반복S.Columns(w시간구분).HorizontalAlignment = CellHorizontalAlignment.Left
