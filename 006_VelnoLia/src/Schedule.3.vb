@@ -344,8 +344,8 @@ Partial Public Class Schedule
                 dt연차일 = CTOD(drLEFT(iAry(1), 10))
 
                 ' The start day is always added, even if the end is not after it. Days are then
-                ' added until the next day's string reaches the end string, so the end day itself
-                ' is not marked. A start on the 10th and end on the 12th gives the 10th and 11th.
+                ' added until the next day's string passes the end string, so the end day itself
+                ' is marked. A start on the 10th and end on the 12th gives the 10th, 11th and 12th.
                 Do
                     If ary연차일.IndexOf(DTOC4(dt연차일, False)) = -1 Then
                         ary연차일.Add(DTOC4(dt연차일, False))
@@ -354,7 +354,7 @@ Partial Public Class Schedule
 
                     ' The comparison is between strings, so it orders correctly only if DTOC4 and
                     ' the stored text share a sortable date format.
-                    If DTOC4(dt연차일, False) >= drLEFT(iAry(2), 10) Then Exit Do
+                    If DTOC4(dt연차일, False) > drLEFT(iAry(2), 10) Then Exit Do
                 Loop
             Next
 
