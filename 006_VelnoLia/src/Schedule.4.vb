@@ -228,6 +228,7 @@ Partial Public Class Schedule
 
         Catch ex As System.Exception
             MsgBox(ex.Message)
+            conn.Close()
             Exit Sub
         End Try
         conn.Close()
