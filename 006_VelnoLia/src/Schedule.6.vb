@@ -70,7 +70,7 @@ Partial Public Class Schedule
         시작분 = CInt(drVAL(SUBS(FpDayS.Cells(iRow, iCol_시간).Text, 4, 2), True))
         Dim 반복주기 As Integer = CInt(drVAL(drRIGHT(FpDayS.Cells(iRow, iCol_분류).Text, 1), True))
 
-        If 시간 = "오후 오전" Then
+        If FpDayS.Cells(iRow, iCol_시간).Text.Contains("오후 오전") Then
             cb시작시.SelectedIndex = 0
         Else
             cb시작시.SelectedIndex = 시작시 + 1
@@ -175,6 +175,7 @@ Partial Public Class Schedule
 
         OleDbConnection1 = New System.Data.OleDb.OleDbConnection(config.ConnStr)
         OleDbConnection1.Open()
+        Try
         OleDbCommand1 = OleDbConnection1.CreateCommand
 
         If bl_추가 Then
@@ -218,7 +219,9 @@ Partial Public Class Schedule
         If bl_추가 = False Then
             MainUt.F작업로그기록(OleDbConnection1, 일시 + "_" + tb비고.Text + "_ID_" + CStr(iRow_추가))
         End If
-        OleDbConnection1.Close()
+        Finally
+            OleDbConnection1.Close()
+        End Try
 
         TabControl1.SelectedIndex = 3
 
