@@ -12,7 +12,7 @@ Partial Public Class Schedule
 
     ''' <summary>
     ''' Handles the search button by running two queries, grouping the hits by date and writing one
-    ''' sheet row per date. Both queries fill the same DT1 before any grouping is done. The first
+    ''' sheet row per date. The first query fills DT3 and only the second fills DT1, which is grouped. The first
     ''' query matches only the ID condition and the 원장 text. The second query also applies the date
     ''' range and the completion and visibility filters.
     ''' </summary>
@@ -53,7 +53,7 @@ Partial Public Class Schedule
         End If
 
         oleAdapter = New OleDb.OleDbDataAdapter(SQL, Dbcon)
-        oleAdapter.Fill(DT1)
+        oleAdapter.Fill(DT3)
 
         QQ = s조건
 
@@ -266,10 +266,10 @@ Partial Public Class Schedule
 
         ' The style words found in S1 are summed into G1, which is passed as the FontStyle
         ' argument.
-        If util.drAT("Italic", S1, False) > 0 Then G1 += 4
-        If util.drAT("Underline", S1, False) > 0 Then G1 += 1
-        If util.drAT("Strikeout", S1, False) > 0 Then G1 += 2
-        If util.drAT("Bold", S1, False) > 0 Then G1 += 8
+        If util.drAT("Italic", S1, False) > 0 Then G1 += 2
+        If util.drAT("Underline", S1, False) > 0 Then G1 += 4
+        If util.drAT("Strikeout", S1, False) > 0 Then G1 += 8
+        If util.drAT("Bold", S1, False) > 0 Then G1 += 1
 
         getFont = New System.Drawing.Font(M.Trim, Nw, G1, GraphicsUnit.Point)
     End Function
