@@ -170,7 +170,7 @@ Partial Class SERIM
         '
         'dt2
         '
-        Me.dt2.CustomFormat = "YYYY/MM/dd"
+        Me.dt2.CustomFormat = "yyyy/MM/dd"
         Me.dt2.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.dt2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dt2.Location = New System.Drawing.Point(198, 24)
@@ -181,7 +181,7 @@ Partial Class SERIM
         'dt1
         '
         Me.dt1.CalendarMonthBackground = System.Drawing.Color.White
-        Me.dt1.CustomFormat = "YYYY/MM/dd"
+        Me.dt1.CustomFormat = "yyyy/MM/dd"
         Me.dt1.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.dt1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dt1.Location = New System.Drawing.Point(8, 24)
