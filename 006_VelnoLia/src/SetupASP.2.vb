@@ -85,7 +85,7 @@ Partial Public Class SetupASP
         dlg설치폴더.SelectedPath = lb설치폴더.Text
 
         lbMDB폴더.Text = (SET8)
-        dlgMDB폴더.SelectedPath = lb설치폴더.Text
+        dlgMDB폴더.SelectedPath = lbMDB폴더.Text
 
         ' For example, a startup path "C:\App" becomes "C:\App\", while "C:\" already ends in a
         ' backslash and is kept as it is.
