@@ -40,9 +40,11 @@ Partial Public Class SetupASP
         Dim ex As Exception
 
         ' All four login fields must be non-blank after trimming. Uses Or, so every field is
-        ' evaluated, and the empty case always shows its message whatever is메시지 is.
+        ' evaluated, and the empty case shows its message only when is메시지 is True.
         If tb데이타소스.Text.Trim = "" Or tb데이타베이스.Text.Trim = "" Or tb아이디.Text.Trim = "" Or tb패스워드.Text.Trim = "" Then
-            MsgBox(ObfuscatedStrings.Decode(3111026), MsgBoxStyle.Critical, "확인요망")
+            If is메시지 = True Then
+                MsgBox(ObfuscatedStrings.Decode(3111026), MsgBoxStyle.Critical, "확인요망")
+            End If
             Return False
         End If
 
@@ -177,6 +179,7 @@ Partial Public Class SetupASP
             ' Any failure, such as the open failing, is shown in a message box, and the function
             ' falls through to return False.
             MsgBox(e.Message)
+            objConn.Close()
         End Try
         Return False
     End Function
@@ -214,7 +217,7 @@ Partial Public Class SetupASP
         Next
         ' Leaves quietly when the table is absent, so callers can run this against databases that
         ' do not have the table yet.
-        If is테이블 = False Then Exit Sub
+        If is테이블 = False Then objConn.Close() : Exit Sub
         '
         objApda = New OleDbDataAdapter(ObfuscatedStrings.Decode(3111388) & a테이블, objConn)
         ' FillSchema with SchemaType.Source loads only column metadata, which provides each
@@ -243,6 +246,7 @@ Partial Public Class SetupASP
                     objCmd.ExecuteNonQuery()
                 End If
             End If
+            objConn.Close()
             Exit Sub
         End If
 
@@ -258,6 +262,7 @@ Partial Public Class SetupASP
                 objCmd.CommandText = ObfuscatedStrings.Decode(3111666) & a테이블 & ObfuscatedStrings.Decode(3111694) & a필드명 & ObfuscatedStrings.Decode(3111708) & an길이 & ObfuscatedStrings.Decode(3111730) & n타입 & ObfuscatedStrings.Decode(3111736)
         End Select
         objCmd.ExecuteNonQuery()
+        objConn.Close()
     End Sub
 
     ''' <summary>
