@@ -25,6 +25,8 @@ Partial Public Class SetupASP
             .Save()
         End With
 
+        Return True
+
     End Function
 
     ''' <summary>
@@ -161,6 +163,7 @@ Partial Public Class SetupASP
     ''' </summary>
     Function sv(ByVal cField As String, Optional ByVal newData As String = "")
         Dim cConn As New OleDb.OleDbConnection(ConnStr)
+        Try
         cConn.Open()
 
         Dim Com As OleDb.OleDbCommand = cConn.CreateCommand()
@@ -169,7 +172,7 @@ Partial Public Class SetupASP
         ' Boolean, which is True only for the text "1", so "0" or a null gives False. Any other
         ' type gives the text.
         If newData = "" Then
-            Com.CommandText = "SELECT " & cField.ToUpper & " FROM Dr_Config"
+            Com.CommandText = "SELECT " & cField.ToUpper & ", S_Type, S_Data FROM Dr_Config WHERE " & cField.ToUpper & " IS NOT NULL"
             Dim dr As OleDb.OleDbDataReader = Com.ExecuteReader()
 
             With dr
@@ -206,7 +209,9 @@ Partial Public Class SetupASP
 
         End If
 
-        cConn.Close()
+        Finally
+            cConn.Close()
+        End Try
 
     End Function
 
