@@ -156,7 +156,7 @@ Public Class SetupKEYLOCK
 
         '메인MDB폴더
         If System.IO.File.Exists(lbMDB폴더.Text + "\MAIN2.MDB") Then
-            System.IO.File.Copy(lbMDB폴더.Text + "\MAIN2.MDB", lbMDB폴더.Text + "\MAIN2.MDB", True)
+            System.IO.File.Copy(lbMDB폴더.Text + "\MAIN2.MDB", lbMDB폴더.Text + "\MAIN2.BAK", True)
         End If
 
         CdUnZipNET1.Destination = lbMDB폴더.Text
@@ -209,6 +209,7 @@ Public Class SetupKEYLOCK
         If frmCONTRACT.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim cNew As String = Format(Now(), "yyyyMMddHHmmss") & "동의"
             cfg("CONTRACTKey", cNew)
+            Return True
         Else
             Me.Close()
             Exit Function
@@ -220,7 +221,7 @@ Public Class SetupKEYLOCK
 
     Private Sub bt설치_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt설치.Click
 
-        F소프트웨어약관동의체크()
+        If Not F소프트웨어약관동의체크() Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor  '커서모양변환
         Dim b자료압축 As Boolean
@@ -506,6 +507,7 @@ Public Class SetupKEYLOCK
         Dim sSql As String = ""
 
         conn.Open()
+        Try
         TablesList = conn.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
 
         '기존테이블삭제
@@ -526,7 +528,9 @@ Public Class SetupKEYLOCK
             comm = New OleDb.OleDbCommand(sSql, conn)
             comm.ExecuteNonQuery()
         Next
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
     Private Sub DefaultValue()
@@ -604,6 +608,7 @@ Public Class SetupKEYLOCK
             DBParaAddsql.SQLParaAdd(sTable, command)
 
             sCOMMAND = ""
+            Dim b오류 As Boolean = False
             For i = 0 To dt.Rows.Count - 1
 
                 For k = 0 To dt.Columns.Count - 1
@@ -619,7 +624,8 @@ Public Class SetupKEYLOCK
                 Try
                     command.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    If Not b오류 Then MsgBox(cTable + ": " + ex.Message)
+                    b오류 = True
                 End Try
                 n변경수 = i + 1
 
@@ -685,10 +691,16 @@ Public Class SetupKEYLOCK
                     End If
 
                     comm.CommandText = STRT(cSql, "CREATE TABLE " + cv, "CREATE TABLE " + cForm)
-                    comm.ExecuteNonQuery()
+                    Try
+                        comm.ExecuteNonQuery()
+                    Catch ex As Exception
+                    End Try
                 Next
                 comm.CommandText = "CREATE VIEW COLUMNS5G_" + cYY(nYear) + "W_ as SELECT * FROM COLUMNS5D_W_"
-                comm.ExecuteNonQuery()
+                Try
+                    comm.ExecuteNonQuery()
+                Catch ex As Exception
+                End Try
 
             Next
         Catch ex As Exception
@@ -918,6 +930,7 @@ Public Class SetupKEYLOCK
         bColum칼럼 = False
         str타입 = ""
         conn.Open()
+        Try
         TablesList = conn.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
         For i = 0 To TablesList.Rows.Count - 1
             If TablesList.Rows(i).ItemArray(2).ToUpper = cCOMMAND_WRK.ToUpper Then
@@ -970,6 +983,9 @@ Public Class SetupKEYLOCK
             comm.ExecuteNonQuery()
 
         End If
+        Finally
+            conn.Close()
+        End Try
 
     End Function
 
