@@ -348,7 +348,7 @@ Implements IExtenderProvider, ISupportInitialize
    target.Size = New System.Drawing.Size(newWidth, thisHeight)
   End If
   If (bestY <= _distance) AndAlso (bestY > 0) Then
-   target.Size = New System.Drawing.Size(thisWidth, newHeight)
+   target.Size = New System.Drawing.Size(target.Size.Width, newHeight)
   End If
  End Sub
 
