@@ -156,6 +156,7 @@ Partial Public Class TGPR
             vTot = vTot + util.drVAL(FpsDB.Cells(aaNOx, mFpUtil.pos("부가세", True, True)).Text, True)
             tot2 = tot2 + util.drVAL(FpsDB.Cells(aaNOx, mFpUtil.pos("금미수금", True, True)).Text, True)
             tot3 = tot3 + util.drVAL(FpsDB.Cells(aaNOx, mFpUtil.pos("금총미수금", True, True)).Text, True)
+            tot4 = tot4 + util.drVAL(FpsDB.Cells(aaNOx, mFpUtil.pos("수금부가세", True, True)).Text, True)
             tot5 = tot5 + util.drVAL(FpsDB.Cells(aaNOx, mFpUtil.pos("수금잔액", True, True)).Text, True)
             tot6 = tot6 + util.drVAL(FpsDB.Cells(aaNOx, mFpUtil.pos("예치금말일누계", True, True)).Text, True)
 
