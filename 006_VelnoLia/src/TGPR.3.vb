@@ -312,6 +312,7 @@ Partial Public Class TGPR
                 End If
             Else
                 ' Rows outside merge mode are appended unchanged, one entry per grid row.
+                arrStrADD(키목록, "")
                 arrStrADD(범위목록, 범위)
                 arrStrADD(품명목록, 품명)
                 arrStrADD(전단가목록, 전단가)
@@ -371,60 +372,60 @@ Partial Public Class TGPR
                 ' The 20-field layout here is read back by position in the slot loop. 순서 is
                 ' stored at both index 6 and index 15.
                 arr1.Add(New Object() {코드, 품번, 대분류코드, 거래구분, 범위, 품명, 순서, 단가, 전단가, 전금액, 단가A, 부가세, 후공정, 감액, 출력바코드, 순서, 전표번호, 사이즈, 금액, 바코드})
-                ' The sort key is a prefix chosen by 출력순서, followed by drSTR(idx, 5). The slot
+                ' The sort key is a prefix chosen by 출력순서, followed by drSTR(arr1.Count - 1, 5). The slot
                 ' loop takes the rightmost five characters back as 순번 to fetch the arr1 entry.
                 ' Non-item and special-purpose codes get a single space in place of the
                 ' looked-up prefix.
                 Select Case 출력순서
                     Case 1
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(idx, 5))
+                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(arr1.Count - 1, 5))
                         Else
-                            arr2.Add(" " & drSTR(idx, 5))
+                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
                         End If
                     Case 2
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(idx, 5))
+                            arr2.Add(ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(arr1.Count - 1, 5))
                         Else
-                            arr2.Add(" " & drSTR(idx, 5))
+                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
                         End If
                     Case 3
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(idx, 5))
+                            arr2.Add(ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(arr1.Count - 1, 5))
                         Else
-                            arr2.Add(" " & drSTR(idx, 5))
+                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
                         End If
                     Case 4
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(idx, 5))
+                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(arr1.Count - 1, 5))
                         Else
-                            arr2.Add(" " & drSTR(idx, 5))
+                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
                         End If
                     Case 5
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(idx, 5))
+                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(arr1.Count - 1, 5))
                         Else
-                            arr2.Add(" " & drSTR(idx, 5))
+                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
                         End If
                     ' Mode 6 puts the 대분류 name, passed through ASPACE with width 20, at the
                     ' front of the key. The slot loop cuts the first 20 characters back out as
                     ' 적요 and uses them as the subtotal group label.
                     Case 6
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ASPACE(F대분류명(cn, 0, 품번), 20) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(idx, 5))
+                            arr2.Add(ASPACE(F대분류명(cn, 0, 품번), 20) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(arr1.Count - 1, 5))
                         Else
-                            arr2.Add(" " & drSTR(idx, 5))
+                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
                         End If
                     ' Any other order setting sorts by the position text alone.
                     Case Else
-                        arr2.Add(drSTR(idx, 5))
+                        arr2.Add(drSTR(arr1.Count - 1, 5))
                 End Select
             End If
         Next
         ' ArrayList.Sort compares the key strings with the default string comparer, so the
         ' prefixes decide the order and the trailing position text only breaks ties.
         arr2.Sort()
-        전적요 = ""
+        전적요 = Nothing
 
         소계수량 = 0
         소계공급가 = 0
@@ -538,10 +539,10 @@ Partial Public Class TGPR
                     ' placed. That slot may start a new page. For example, group rows with
                     ' quantities 3 and 2 give a subtotal of 5.
                     If 출력순서 = 6 Then
-                        ' The first sorted entry seeds the label so that it does not trigger a
+                        ' The first item entry placed here seeds the label so that it does not trigger a
                         ' subtotal. The sums are parsed from the display texts, not from the
                         ' numeric fields.
-                        If idx = 0 Then 전적요 = 적요
+                        If 전적요 Is Nothing Then 전적요 = 적요
                         If 전적요 <> 적요 Then
                             FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 전적요
                             FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = TRA(소계수량, xxPICEA, , -1, -1)
@@ -583,7 +584,7 @@ Partial Public Class TGPR
                     FpsDB.Cells(i행, anrb.pos("공급가" & PSTR(i묶음), True, True)).Text = 후공정
                     FpsDB.Cells(i행, anrb.pos("부가세" & PSTR(i묶음), True, True)).Text = 출력바코드
                     총수량 = 총수량 + 단가
-                    수량합 = drVAL(FpsDB.Cells(i행, anrb.pos("단가", True, True)).Text, True) + 단가
+                    수량합 = drVAL(FpsDB.Cells(i행, anrb.pos("수량", True, True)).Text, True) + 단가
                     공급가합 = drVAL(FpsDB.Cells(i행, anrb.pos("공급가", True, True)).Text, True) + 부가세
                     부가세합 = drVAL(FpsDB.Cells(i행, anrb.pos("부가세", True, True)).Text, True) + 감액
                     FpsDB.Cells(i행, anrb.pos("수량", True, True)).Text = TRA(수량합, xxPICEA, , -1, -1)
@@ -692,7 +693,7 @@ Partial Public Class TGPR
         If FpsDB.RowCount > 0 Then
             ' The work log entry is built from the first sheet row's title, customer, business
             ' number and balance cells, together with the configured output method.
-            F작업로그기록(cn, FpsDB.Cells(0, anrb.pos("거래명세서", True, True)).Text & " 상호 " & FpsDB.Cells(0, anrb.pos("lbA상호", True, True)).Text & " 사업자번호 " & FpsDB.Cells(0, anrb.pos("LBA사업자번호", True, True)).Text & " 거래이월 " & FpsDB.Cells(0, anrb.pos("거래계", True, True)).Text & " 거래계 " & FpsDB.Cells(0, anrb.pos("lbA거래계", True, True)).Text.Trim() & " 이월잔액 " & FpsDB.Cells(0, anrb.pos("lbA이월잔액", True, True)).Text.Trim(), a거래표출력방법(CInt(cfg숫자("CONWIN_GPR", "출력방법", ""))) & "거래명세서발행", False, "", 0)
+            F작업로그기록(cn, FpsDB.Cells(0, anrb.pos("거래명세서", True, True)).Text & " 상호 " & FpsDB.Cells(0, anrb.pos("lbA상호", True, True)).Text & " 사업자번호 " & FpsDB.Cells(0, anrb.pos("LBA사업자번호", True, True)).Text & " 거래이월 " & FpsDB.Cells(0, anrb.pos("거래이월", True, True)).Text & " 거래계 " & FpsDB.Cells(0, anrb.pos("lbA거래계", True, True)).Text.Trim() & " 이월잔액 " & FpsDB.Cells(0, anrb.pos("lbA이월잔액", True, True)).Text.Trim(), a거래표출력방법(CInt(cfg숫자("CONWIN_GPR", "출력방법", ""))) & "거래명세서발행", False, "", 0)
         End If
         ' The connection closes here. The fax checks below use only the sheet and the
         ' configuration.
@@ -723,6 +724,7 @@ Partial Public Class TGPR
                     If mCustKi <> drVAL(FpsDB.Cells(idx, anrb.pos("이력키", True, True)).Text, True) Then
                         MsgBox("거래처가 다른 거래명세표가 포함되어 있습니다", MsgBoxStyle.Critical, "주의")
                         팩스실행 = False
+                        Me.Cursor = Cursors.Arrow
                         Return False
                     End If
                 Next
@@ -734,6 +736,7 @@ Partial Public Class TGPR
                     If mcust팩스.Trim().Length < 9 Then
                         SIGN("팩스번호가 비어있습니다.", 2, , True, False, True)
                         팩스실행 = False
+                        Me.Cursor = Cursors.Arrow
                         Return False
                     End If
                 End If
