@@ -166,9 +166,8 @@ Partial Public Class TGPR
 
                 Case "소분류명"
                     If lngREC_NO > 0 Then
-                        ' This column appends the trimmed value with no padding, so for rows with
-                        ' an item number the width here depends on the text length, not on mhang.
-                        sss += "" + ItemUT.ItemReadFast(ParamConn, "소분류명", lngREC_NO).Trim
+                        ' This column pads the trimmed value to mhang, like the other columns.
+                        sss = sss & "" & util.prtASPACE(ItemUT.ItemReadFast(ParamConn, "소분류명", lngREC_NO).Trim, mhang)
                     Else
                         sss = sss & "" & util.SPACE(mhang)
                     End If
@@ -199,15 +198,15 @@ Partial Public Class TGPR
                     End If
 
                 Case "거래처명"
-                    If lngREC_NO > 0 Then
-                        sss = sss & "" & util.prtRSPACE(util.TRA(ItemUT.ItemReadFast(ParamConn, "규격", lngREC_NO), config.xxPICEA), mhang)
+                    If lngSA_NO > 0 AndAlso MainUt.F특수업종(24) Then
+                        sss = sss & "" & util.prtASPACE(DBUtil.SaReadFast(ParamConn, "상호", lngSA_NO, True), mhang)
                     Else
                         sss = sss & "" & util.SPACE(mhang)
                     End If
 
                 Case "총수량"
                     If lngREC_NO > 0 Then
-                        sss = sss & "" & util.prtASPACE(ItemUT.ItemReadFast(ParamConn, "단위", lngREC_NO), mhang)
+                        sss = sss & "" & util.prtRSPACE(util.TRA(mqty, config.xxPICEA), mhang)
                     Else
                         sss = sss & "" & util.SPACE(mhang)
                     End If
