@@ -70,18 +70,18 @@ Partial Public Class TGPR
                     FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD", jj, False, False))
 					FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD1", jj, False, False))
                     FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD2", jj, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD3", jj, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD4", jj, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD5", jj, False, False))
+                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD3", jj, False, False))
+                    FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD4", jj, False, False))
+                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD5", jj, False, False))
 				End If
 			Else
 				If nQty > 0 Then
                     FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD", nQty, False, False))
                     FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD1", nQty, False, False))
                     FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD2", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD3", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD4", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD5", nQty, False, False))
+                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD3", nQty, False, False))
+                    FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD4", nQty, False, False))
+                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD5", nQty, False, False))
                 End If
 			End If
 			
