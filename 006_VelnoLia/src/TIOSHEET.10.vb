@@ -202,7 +202,7 @@ Partial Public Class TIOSHEET
                 ' For example, 200,000 + 50,000 + 5,000 - 30,000 - 0 - 0 gives 225,000, because
                 ' sales raise the balance and receipts lower it.
                 lb잔액값.Text = TRG(mCust2_JUNJAN + RJI_PAN + RSUMVAT - RGIN - RDGIN - RJI_INGUM, xxPICGUM)
-                lb출고액.Text = "지출액"
+                lb출고액.Text = "판매액"
                 lb입금액.Text = "수금액"
                 lb부가세.Text = "부가세"
             Case 23
