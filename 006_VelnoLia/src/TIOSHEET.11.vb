@@ -243,6 +243,12 @@ Partial Public Class TIOSHEET
         pLOT.F읽기()
         ' The dialog is a second, new LOT_seek rather than the one read above. It is shown
         ' modally, so the return waits for it to close.
-        If (p품명규격.Length = 0) OrElse (pLOT.is완전일치검색(p품명규격) = False) Then pLOT = New LOT_seek(Me) : pLOT.ShowDialog() : Return pLOT.did연속작업
+        If (p품명규격.Length = 0) OrElse (pLOT.is완전일치검색(p품명규격) = False) Then
+            pLOT.Dispose() : pLOT = New LOT_seek(Me) : pLOT.ShowDialog()
+            Dim p연속 As Boolean = pLOT.did연속작업
+            pLOT.Dispose()
+            Return p연속
+        End If
+        pLOT.Dispose()
     End Function
 End Class
