@@ -126,7 +126,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 mCode = util.TRA(xDanga, config.xxPICEA, "수량", -1, -1).TrimStart
                 fpS.Cells(mRow, f.pos("수량", True, True)).Text = mCode
                 fpS.Cells(mRow, f.pos("품목사양", True, True)).Text = util.StrIF(mBon > 0, mBon & "본", "") & util.StrIF(mQty > 0, mQty & "매", "")
-                fpS.Cells(mRow, f.pos("품목", True, True)).Value = fpS.Cells(mRow, f.pos("품목사양", True, True)).Text
+                fpS.Cells(mRow, f.pos("품목사양", True, True)).Value = fpS.Cells(mRow, f.pos("품목사양", True, True)).Text
             End If
         End If
         ' In the trade 30 branch mCode was overwritten with the formatted quantity, so an asterisk
@@ -219,13 +219,14 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         End If
     End Sub
     ''' <summary>
-    ''' mRow is captured before aogx runs, so the column choice below uses that row even if aogx
-    ''' called GoNextRow.
+    ''' mRow is captured before aogx runs; if aogx handed off to GoNextRow (품목번호 0), no column is
+    ''' chosen here.
     ''' </summary>
     Private Sub aogy()
         Dim mRow As Integer
         mRow = fpS.ActiveRowIndex
         Call aogx()
+        If (fpS.Cells(mRow, f.pos("품목번호", True, True)).Value = 0) Then Exit Sub
         ' In work mode 38 the spec text is saved and input always goes to 수량.
         If config.cfgFWORK = 38 Then
             Me.aoec = fpS.Cells(mRow, f.pos("품목사양", True, True)).Text
