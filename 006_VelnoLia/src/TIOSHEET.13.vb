@@ -291,7 +291,7 @@ Partial Public Class TIOSHEET
                        단가 = If(수량 = 0, 0, If(비과세 = 0, util.ROUND(금액 / 수량 / 1.1, 0), util.ROUND(금액 / 수량, 0)))
                        금액 = 단가 * 수량
                    ElseIf config.cfgFJUN_GUM = 6 Or config.cfgFJUN_GUM = 7 Then
-                       단가 = util.ROUND(금액 / 수량, util.F소수자릿수(config.xxPICPR))
+                       단가 = If(수량 = 0, 0, util.ROUND(금액 / 수량, util.F소수자릿수(config.xxPICPR)))
                    End If
                Else
                    ' All other cases with an SPC code recompute through make금액부가세 with customer 0
