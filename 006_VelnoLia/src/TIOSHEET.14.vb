@@ -228,7 +228,7 @@ Partial Public Class TIOSHEET
                         ' Mode 5 needs a positive iNewID. The connection is opened only around the
                         ' special-price lookups, whose result is formatted with xxPICPR.
                         If iNewID > 0 Then
-                            Dim conn As OleDbConnection = New OleDbConnection(ConnStr)
+                            Using conn As OleDbConnection = New OleDbConnection(ConnStr)
                             conn.Open()
                             ' Code 22 with a positive iDansu looks the price up by iDansu; every
                             ' other case uses iNewID.
@@ -241,7 +241,7 @@ Partial Public Class TIOSHEET
                                     MainUt.p24거래처_품목별특별단가(conn, iNewID, iKcod), _
                                     xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351316), -1, -1)
                             End If
-                            conn.Close()
+                            End Using
                             fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351322), True, True)).Text = sBuf
                             Call GF_DISP(iRow, True, True)
                         End If
