@@ -198,6 +198,10 @@ Partial Public Class TIOSHEET
                             InWorkKind = n과세구분
                     End Select
                     mRow = i
+                    If (config.cfgFWORK = 8 And (InWorkKind = 1 Or InWorkKind = 3)) Then
+                        aoev = dt.Rows(i)("IL12RQ")
+                        aoew = dt.Rows(i)("IL15RQ")
+                    End If
                     Exit For
                 End If
             Next
