@@ -60,7 +60,7 @@ Partial Public Class TIOSHEET
 
         ' Checks the picker date on the open connection; on failure that call also resets the
         ' picker to the config.x가상시계 date.
-        If F달력날짜점검(mConn, True) = False Then Return False
+        If F달력날짜점검(mConn, True) = False Then mConn.Close() : Return False
 
         aonw()
 
@@ -70,7 +70,7 @@ Partial Public Class TIOSHEET
         ' the flow falls through to the 압축해제스킵 path.
         If is신규허용 = False AndAlso bExistFile = False Then
             ' From aonw onward, every early return calls aonx first, as here.
-            aonx()
+            mConn.Close() : aonx()
             Return False
         End If
         aogg()
@@ -88,21 +88,21 @@ Partial Public Class TIOSHEET
             Case Is <= 20
                 If ChkPass("TIOSHEET_원본", InArrayIndex + 1, "") = False Then
                     '원본출력권한 없음, 권한비교표에서 확인요망.
-                    aonx()
+                    mConn.Close() : aonx()
                     SIGN("-IMP-작업조건 ""원본인쇄"" 권한설정을 확인하세요.() TIOSHEET_원본", 2, ICONINFORMATION, True, False, True)
                     Return False
                 End If
             Case 21
                 If ChkPass("TIOSHEET_센타출고", 16, "") = False Then
                     '출고전표확인권한 없음, 요망.
-                    aonx()
+                    mConn.Close() : aonx()
                     SIGN("-IMP-작업조건 ""출고전표확인"" 권한설정을 확인하세요.() TIOSHEET_센타출고", 2, ICONINFORMATION, True, False, True)
                     Return False
                 End If
             Case 22, 23
                 '출고전표확인권한 없음, 요망.
                 If ChkPass("TIOSHEET_최종출고", 3, "") = False Then
-                    aonx()
+                    mConn.Close() : aonx()
                     SIGN("-IMP-작업조건 ""출고전표확인"" 권한설정을 확인하세요.() TIOSHEET_최종출고", 2, ICONINFORMATION, True, False, True)
                     Return False
                 End If
