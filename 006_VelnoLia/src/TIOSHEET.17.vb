@@ -53,6 +53,7 @@ Partial Public Class TIOSHEET
                 '이건 매입-정상적으로 온게 아님 
                 부가세타입 = Keys부가세.과세매입 & "' OR 부가세타입 <>'" & InWorkKind & "'"
         End Select
+        부가세타입 = "부가세타입 ='" & 부가세타입 & If(부가세타입.EndsWith("'"), "", "'")
         ' The default of -1 appends nothing. For example, InWorkKind 4 with n과세구분 1 yields the
         ' 면세매출 key followed by the 매출매입구분 0 to 3 range. Because AND binds tighter than OR in SQL,
         ' for the compound cases the appended text applies only to the last OR term.
@@ -63,12 +64,12 @@ Partial Public Class TIOSHEET
                 부가세타입 += " And (매출매입구분 >= 0 And 매출매입구분 <=3)" '부가세 승인거래 
         End Select
 
-        ' jShort stays empty, so the statement begins "Select * FROM DISTINCTROW tio WHERE".
-        j = " FROM DISTINCTROW" & _
+        ' jShort stays empty, so the statement begins "Select DISTINCTROW * FROM tio WHERE".
+        j = " FROM" & _
         " tio" & _
          " WHERE 전표일자 = '" & util.drLEFT(Me.mDate, 2) & "'   "
 
-        j = "Select" & jShort & " * " & j
+        j = "Select DISTINCTROW" & jShort & " * " & j
 
         If util.ASCAN(New Int32() {7, 8}, InWorkKind) > -1 Then
             j = j & " AND SUBSTRING(전표일자,1,2)='" & Me.mDate & "' AND 전표번호=" & Me.mJunNo & " AND (" & 부가세타입 & ") Order By 순번 ASC"
@@ -134,10 +135,10 @@ Partial Public Class TIOSHEET
                 End If
                 fpS.Cells(k, Me.f.pos("공급가액", True, True)).Text = util.NullToStr(.Item("공급가액"))
                 fpS.Cells(k, Me.f.pos("적수", True, True)).Text = .Item("적수")
-                fpS.Cells(k, Me.f.pos("LOT번호", True, True)).Text = ""
+                If util.ASCAN(New Int32() {7, 8}, InWorkKind) = -1 Then fpS.Cells(k, Me.f.pos("LOT번호", True, True)).Text = ""
                 fpS.Cells(k, Me.f.pos("포장단위", True, True)).Text = .Item("포장단위")
 
-                fpS.Cells(k, Me.f.pos("공급가액", True, True)).Text = .Item("공급가액")
+                fpS.Cells(k, Me.f.pos("공급가액", True, True)).Text = util.NullToStr(.Item("공급가액"))
                 fpS.Cells(k, Me.f.pos("과세구분", True, True)).Text = .Item("과세구분")
                 fpS.Cells(k, Me.f.pos("기본창고번호", True, True)).Text = .Item("기본창고번호")
                 fpS.Cells(k, Me.f.pos("등급", True, True)).Text = .Item("등급")
