@@ -342,7 +342,7 @@ Partial Public Class TIOSHEET
             Exit Sub
         End If
         ' Unless svFJEJO is 1, the kinds matched in this list are refused.
-        If config.svFJEJO <> 1 And util.ASCAN(New Integer() {15, 16, 20}, InWorkKind) > 0 Then
+        If config.svFJEJO <> 1 And util.ASCAN(New Integer() {15, 16, 20}, InWorkKind) > -1 Then
             '고정 사원만 전표입력: cfgFJEJO:1
             '차단
             nConn.Close()
@@ -367,7 +367,7 @@ Partial Public Class TIOSHEET
         End If
         inJunNo = F신규번호(nConn, mDate)
         ' A -1 from F신규번호 marks a forced end and closes the form.
-        If inJunNo = -1 Then m강제종료 = True : Me.Cursor = Cursors.Arrow : Me.Close() : Exit Sub
+        If inJunNo = -1 Then nConn.Close() : m강제종료 = True : Me.Cursor = Cursors.Arrow : Me.Close() : Exit Sub
         mJunNo = inJunNo
         ' A number above 99999 is clamped to 99999, and that slip is loaded instead of starting a
         ' new one.
