@@ -190,10 +190,10 @@ Partial Public Class TIOSHEET
                 m발신코드 = mChoose.p발신
                 m수신코드 = mChoose.p수신
                 mCust = mChoose.p청구
-                mCustName = lb사원.Text
-                lb상호.Text = Label_Amp_And(GuraeRead("elect code,a상호 from jemok where code = ", m발신코드, False, False))
+                lb상호.Text = Label_Amp_And(GuraeRead("select code,a상호 from jemok where code = ", m발신코드, False, False))
                 lb지판.Text = GuraeRead("select code,a상호 from jemok where code = ", m수신코드, False, False)
                 lb사원.Text = GuraeRead("select code,a상호 from jemok where code = ", mCust, False, False)
+                mCustName = lb사원.Text
                 is운송지정 = True
                 EditMode(ParamConn, True, False)
                 is거래추가 = True
@@ -209,7 +209,7 @@ Partial Public Class TIOSHEET
         ElseIf (VIP유료(False) AndAlso ASCAN(ILUTIL.a지점관련전표, InWorkKind) > -1 AndAlso ctm지점고정.Checked) And util.ASCAN(OUTARR2, cfg지점고정코드) > 0 Then
             F상호초기화()
             mCust = cfg지점고정코드
-            mCustName = GuraeReadFast(ParamConn, "elect JIJUM FROM TRADER where CODE = ", mCust, False, False)
+            mCustName = GuraeReadFast(ParamConn, "select JIJUM FROM TRADER where CODE = ", mCust, False, False)
             tb상호.Text = mCustName
             lb상호.Text = Label_Amp_And(mCustName)
             ctm전체찾기.Enabled = False
@@ -217,7 +217,7 @@ Partial Public Class TIOSHEET
         ElseIf (VIP유료(False) AndAlso ASCAN(ILUTIL.a지점관련전표, InWorkKind) > -1 AndAlso clsJIJum.F지점고정거래처코드(x지점고정) > 0) Then
             F상호초기화()
             mCust = clsJIJum.F지점고정거래처코드(x지점고정)
-            mCustName = GuraeReadFast(ParamConn, "elect JIJUM FROM TRADER where CODE = ", mCust, False, False)
+            mCustName = GuraeReadFast(ParamConn, "select JIJUM FROM TRADER where CODE = ", mCust, False, False)
             tb상호.Text = mCustName
             lb상호.Text = Label_Amp_And(mCustName)
             ctm전체찾기.Enabled = False
@@ -226,7 +226,7 @@ Partial Public Class TIOSHEET
             F상호초기화()
             mCust = initmCust
             initmCust = 0
-            mCustName = GuraeReadFast(ParamConn, "elect JIJUM FROM TRADER where CODE = ", mCust, False, False)
+            mCustName = GuraeReadFast(ParamConn, "select JIJUM FROM TRADER where CODE = ", mCust, False, False)
             tb상호.Text = mCustName
             lb상호.Text = Label_Amp_And(mCustName)
             ctm전체찾기.Enabled = False
