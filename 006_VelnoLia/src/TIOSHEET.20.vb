@@ -252,7 +252,7 @@ p1:
 
         ' The three modes differ only in which customer field must be non-empty. Each reads SACODE
         ' from ATONG slips for the customer's MJI, and ExecuteScalar returns the newest by
-        ' ACREDATE. Mode 3 reaches p1 by falling through.
+        ' ACREDATE, except mode 2, which returns the oldest. Mode 3 reaches p1 by falling through.
         If config.cfgFGUR_SA = 1 AndAlso mCust > Nothing AndAlso GuraeReadFast(ParamConn, "SAYYMMDD", mCust, False, False) <> "" Then      '동일거래처 최근그랍..
             ' Opens the connection when the caller passes a closed one.
             If ParamConn.State <> ConnectionState.Open Then ParamConn.Open()
@@ -263,7 +263,7 @@ p1:
         ElseIf config.cfgFGUR_SA = 2 AndAlso mCust > Nothing AndAlso GuraeReadFast(ParamConn, "checkdate ", mCust, False, False) <> "" Then      '동일거래처 최초그랍..
             If ParamConn.State <> ConnectionState.Open Then ParamConn.Open()
             aodu = ParamConn.CreateCommand
-            aodu.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE DESC"
+            aodu.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE ASC"
             mSa = NullToNum(aodu.ExecuteScalar())
             GoTo p1
         ElseIf config.cfgFGUR_SA = 3 AndAlso mCust > Nothing AndAlso GuraeReadFast(ParamConn, "poldcode ", mCust, False, False) <> "" Then
