@@ -51,6 +51,7 @@ Partial Public Class TIOSHEET
 		Cnn = New OleDb.OleDbConnection(config.ConnStr)
 
 
+		Try
 		Cnn.Open()
 
 		Call F거래처비고알림창(Cnn, InWorkKind, mJi, True)
@@ -100,9 +101,9 @@ Partial Public Class TIOSHEET
 
 			With aodu
 				If (InWorkKind = 22) Or (InWorkKind = 23) Or ((InWorkKind = 19) And (config.cfgFJUNINP10 = 2)) Then
-					.CommandText = "Select 매입전표번호" & " FROM 전표." & DrLeft(mDate, 2) & " Where 입력날짜 =?" & " and 매입전표번호=" & CStr(mJunNo) & " and 거래처코드=" & CStr(mJi) & " & | and 반품거래처코드=" & CStr(mJi) & ""
+					.CommandText = "Select 매입전표번호" & " FROM 전표." & DrLeft(mDate, 2) & " Where 입력날짜 =?" & " and 매입전표번호=" & CStr(mJunNo) & " and 거래처코드=" & CStr(mJi) & " and 반품거래처코드=" & CStr(mJi) & ""
 				Else
-					.CommandText = "Select 전표번호" & " FROM 전표." & DrLeft(mDate, 2) & " Where 입력날짜 =?" & " and 전표번호=" & CStr(mJunNo) & " and 거래처코드=" & CStr(mCust) & " & | and 반품거래처코드=" & CStr(mCust) & ""
+					.CommandText = "Select 전표번호" & " FROM 전표." & DrLeft(mDate, 2) & " Where 입력날짜 =?" & " and 전표번호=" & CStr(mJunNo) & " and 거래처코드=" & CStr(mCust) & " and 반품거래처코드=" & CStr(mCust) & ""
 				End If
 				.Parameters.AddWithValue("@입력날짜", mDate)
 
@@ -240,8 +241,10 @@ Partial Public Class TIOSHEET
 
 
 		Call EditMode(Cnn, True, blRtn)
-		Cnn.Close()
 		Me.Cursor = Cursors.Arrow
+		Finally
+			Cnn.Close()
+		End Try
 
 
 		Exit Sub
