@@ -133,6 +133,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                                     ' Returning here leaves nothing written, because no insert or
                                     ' update has run yet.
                                     Me.Cursor = System.Windows.Forms.Cursors.Arrow
+                                    ACN.Close()
                                     Return False
                             End Select
                         End If
@@ -154,12 +155,14 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             ' The stock check runs for cfgFJUNINP11 values 3 and 5, unless permission 37 passes. A
             ' failed check stops the save before any write.
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            ACN.Close()
             Return False
         End If
         ' When the setting equals 1, a failed purchase-price check stops the save before any
         ' write.
         If cfg숫자(GetText(3368982), GetText(3369004), "") = 1 AndAlso Not OilUtil.F입고가초과구매검사() Then '입고가초과구매방지
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            ACN.Close()
             Return False
         End If
 
@@ -167,6 +170,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         ' stops the save.
         If config.svMISU_MAX >= 1 AndAlso Not ILUTIL.F적색한도전표제한(InWorkKind, mCust, mJi, CDec(drVAL(lb잔액값.Text, True))) Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            ACN.Close()
             Return False
         End If
         ILUTIL.F일결산표시(ACN, mDate, False) '전표현황체크
@@ -228,6 +232,8 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Dim dSU As Decimal, dVAT_E As Decimal, d할인액 As Decimal, d주문순번 As Decimal
         Dim msgBuf As String, REMARK As String, str매입처 As String
         Dim i매출구분%, 순번%
+        Dim TR As OleDbTransaction = ACN.BeginTransaction()
+        aodu.Transaction = TR
         For r = 0 To aoju() - 1
             iFee = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369276), True, True)).Value)
             iP_CHA = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369288), True, True)).Value)
@@ -411,9 +417,11 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                         End If
                     End If
                 Catch EX As Exception
-                    ' Rows executed earlier in this loop have already been sent. The method
+                    ' Rows executed earlier in this loop are rolled back. The method
                     ' returns False before deletions, COrder and the reset of mUpdate, so a later
                     ' save sends all rows again.
+                    TR.Rollback()
+                    ACN.Close()
                     Me.Cursor = System.Windows.Forms.Cursors.Arrow
                     F에러리포트(GetText(3371174) & EX.Message & GetText(3371192) & Be, GetText(3371198), False)
                     MsgBox(EX.Message & GetText(3371232) & Be, MsgBoxStyle.Critical, GetText(3371238))
@@ -435,10 +443,17 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
 
             Next
         Catch EX As Exception
-            ' A failed delete is reported but does not stop the save. Deletions after the failing
-            ' one are skipped, because the loop sits inside this Try.
+            ' A failed delete is reported, every write of this save is rolled back and the save
+            ' stops.
             F에러리포트(GetText(3371316) & EX.Message & GetText(3371342) & Be, GetText(3371348), False)
+            TR.Rollback()
+            ACN.Close()
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            MsgBox(EX.Message, MsgBoxStyle.Critical)
+            Return False
         End Try
+        TR.Commit()
+        aodu.Transaction = Nothing
 
         ' COrder receives the open connection, the grid, aoee and the current aDelete list. Its
         ' history record is written before Excute, and both finish before the connection is
