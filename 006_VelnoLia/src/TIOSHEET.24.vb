@@ -139,12 +139,13 @@ Partial Public Class TIOSHEET
         Me.Cursor = Cursors.WaitCursor
         sr = 0
 
-        ' The scan always runs from row 0 to ec. With 10 rows and the active row at 3,
-        ' NotInclude현재행이후 scans rows 0–3. The other two cases scan rows 0–9.
+        ' The scan runs from sr to ec. With 10 rows and the active row at 3,
+        ' NotInclude현재행이후 scans rows 0–3, NotInclude현재행이전 scans rows 3–9, otherwise rows 0–9.
         If NotInclude현재행이후 Then
             Sc = 현재행
             ec = 현재행
         ElseIf NotInclude현재행이전 Then
+            sr = 현재행
             Sc = fpS.RowCount - 1
             ec = fpS.RowCount - 1
         Else
