@@ -305,10 +305,11 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Dim cn As OleDbConnection = New OleDbConnection(VelnoLia.config.ConnStr)
         cn.Open()
 
-        ' Reads the newest row of the year's TIT전표 table, ordered by JUNNO then ID descending. It
+        ' Reads this slip's rows of the year's TIT전표 table, ordered by JUNNO then ID descending. It
         ' is the table GTIT전표비고 draws 비고1, 비고2 and 송장 from.
-        Dim wSQL As String = "select top 1 * from TIT전표" & YEAR4(Me.mDate) & " order by JUNNO desc, ID desc"
+        Dim wSQL As String = "select * from TIT전표" & YEAR4(Me.mDate) & " where JUNNO = ? order by JUNNO desc, ID desc"
         Dim da As OleDbDataAdapter = New OleDbDataAdapter(wSQL, cn)
+        da.SelectCommand.Parameters.AddWithValue("?", Me.mJunNo)
         Dim tl As DataTable = New DataTable
         da.Fill(tl)
         Dim szno As String = ""
