@@ -43,6 +43,7 @@ Partial Public Class TIOSHEET
         Dim sTEMP As String
 
         Dim pCN As New OleDbConnection(config.ConnStr)
+        Try
         pCN.Open()
 
         F전표읽기(pCN, "", ac, -1)
@@ -119,13 +120,17 @@ Partial Public Class TIOSHEET
                 If dt.Rows.Count > 0 Then
                     sTEMP = util.NullToStr(dt.Rows(0)(5))
                     If Array.IndexOf(config.e전자계산서상태, sTEMP) > -1 Then
-                        Me.bt세금서.Text = "전자발행" & VatUtil.P전자계산서상태(sTEMP, False) & ")"
+                        Me.bt세금서.Text = "전자발행(" & VatUtil.P전자계산서상태(sTEMP, False) & ")"
                     End If
                 End If
             End If
         End If
 
+        frm계산서.Dispose()
         GoNextRow(True, True)
+        Finally
+            pCN.Close()
+        End Try
     End Sub
 
     Private Sub bt조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt조회.Click
