@@ -137,7 +137,7 @@ Partial Public Class TIOSHEET
                     Case 2
                         fpS.Cells(mT2, f.pos(창고코드, True, True)).Text = util.cfgRead(고객담당코드, "", "")
                     Case 3
-                        fpS.Cells(mT2, f.pos(단위코드, True, True)).Text = util.cfgRead(회사코드, "", "")
+                        fpS.Cells(mT2, f.pos(창고코드, True, True)).Text = util.cfgRead(회사코드, "", "")
                 End Select
 
             End If
@@ -336,7 +336,7 @@ Partial Public Class TIOSHEET
                 ' rules are skipped.
                 If lks단위코드 = 5 Or lks단위코드 = 6 Or lks단위코드 = 11 Or lks단위코드 = 12 Or lks단위코드 = 28 Or lks단위코드 = 31 Then
                     If bt입출금.Enabled = False Then
-                        fpS.Cells(JJ, i).Locked = True
+                        fpS.Cells(JJ, 시작, JJ, 마지막).Locked = True
                         Continue For
                     End If
                 End If
@@ -393,8 +393,8 @@ Partial Public Class TIOSHEET
                 End If
             End If
         Next
-        Me.Cursor = oldCursor
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.Cursor = oldCursor
         fp.Focus()
     End Sub
 
