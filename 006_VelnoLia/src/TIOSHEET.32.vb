@@ -25,8 +25,8 @@ Partial Public Class TIOSHEET
 #Region " 전표보호 "
     ''' <summary>
     ''' Stamps 전표보호 on gTN전표a, then refuses if a voucher row with this date and number already
-    ''' exists, then writes a lock row. When the paid branch-fixing check applies, it also
-    ''' refuses if the sales ledger already holds this voucher for the fixed customer. Returns
+    ''' exists. When the paid branch-fixing check applies, it also refuses if the sales ledger
+    ''' already holds this voucher for the fixed customer. Then it writes one lock row. Returns
     ''' False after any refusal or a failed stamp. EndWork=True stops right after the stamp and
     ''' returns True.
     ''' </summary>
@@ -78,26 +78,6 @@ Partial Public Class TIOSHEET
         End If
         '-.update를 이제 막 시작하려한다.
         MyReader.Close()  '-.계속해서 ExecuteReader는 금하셔야 합니다.
-        ' Set before the insert. An exception from the INSERT is not caught here, so it
-        ' propagates to the caller instead of returning False.
-        F_Result = True
-        With MyCmd
-            .Parameters.Clear()
-            ' Values are bound positionally in column order: date, number, customer, branch,
-            ' business site, session (ID폼), user (config.xID) and this machine's host name
-            ' from Dns.GetHostName.
-            .CommandText = "INSERT INTO " & gTN전표Lock & "( 전표일자,전표번호,거래처,지점,사업장,session_id,ID,pos ) " & _
-                           "     VALUES (?, ?, ?, ?, ?, ?, ?, ?)"
-            .Parameters.AddWithValue("@전표일자", mDate & "")
-            .Parameters.AddWithValue("@전표번호", mJunNo)
-            .Parameters.AddWithValue("@거래처", mCust)
-            .Parameters.AddWithValue("@지점", mJi)
-            .Parameters.AddWithValue("@사업장", mSa)
-            .Parameters.AddWithValue("@session_id", ID폼 & "")
-            .Parameters.AddWithValue("@ID", config.xID & "")
-            .Parameters.AddWithValue("@pos", Dns.GetHostName)
-            .ExecuteNonQuery()
-        End With
         ' The branch conflict check runs only when MainUt.VIP유료(False) is true.
         If MainUt.VIP유료(False) Then
             ' Two triggers are possible. Either the 지점고정 menu item is checked and util.ASCAN
@@ -150,25 +130,28 @@ Partial Public Class TIOSHEET
                 End If
                 MyReader.Close()
 
-                F_Result = True
-                ' On passing the branch check, a second lock row with the same values is
-                ' inserted, so this path leaves two rows for the voucher.
-                With MyCmd
-                    .Parameters.Clear()
-                    .CommandText = "INSERT INTO " & gTN전표Lock & "( 전표일자,전표번호,거래처,지점,사업장,session_id,ID,pos ) " & _
-                                   "     VALUES (?, ?, ?, ?, ?, ?, ?, ?)"
-                    .Parameters.AddWithValue("@전표일자", mDate & "")
-                    .Parameters.AddWithValue("@전표번호", mJunNo)
-                    .Parameters.AddWithValue("@거래처", mCust)
-                    .Parameters.AddWithValue("@지점", mJi)
-                    .Parameters.AddWithValue("@사업장", mSa)
-                    .Parameters.AddWithValue("@session_id", ID폼 & "")
-                    .Parameters.AddWithValue("@ID", config.xID & "")
-                    .Parameters.AddWithValue("@pos", Dns.GetHostName)
-                    .ExecuteNonQuery()
-                End With
             End If
         End If
+        ' Set before the insert. An exception from the INSERT is not caught here, so it
+        ' propagates to the caller instead of returning False.
+        F_Result = True
+        With MyCmd
+            .Parameters.Clear()
+            ' Values are bound positionally in column order: date, number, customer, branch,
+            ' business site, session (ID폼), user (config.xID) and this machine's host name
+            ' from Dns.GetHostName.
+            .CommandText = "INSERT INTO " & gTN전표Lock & "( 전표일자,전표번호,거래처,지점,사업장,session_id,ID,pos ) " & _
+                           "     VALUES (?, ?, ?, ?, ?, ?, ?, ?)"
+            .Parameters.AddWithValue("@전표일자", mDate & "")
+            .Parameters.AddWithValue("@전표번호", mJunNo)
+            .Parameters.AddWithValue("@거래처", mCust)
+            .Parameters.AddWithValue("@지점", mJi)
+            .Parameters.AddWithValue("@사업장", mSa)
+            .Parameters.AddWithValue("@session_id", ID폼 & "")
+            .Parameters.AddWithValue("@ID", config.xID & "")
+            .Parameters.AddWithValue("@pos", Dns.GetHostName)
+            .ExecuteNonQuery()
+        End With
         Return F_Result
     End Function
 #End Region
@@ -395,8 +378,8 @@ Partial Public Class TIOSHEET
                 셀색상표시(False)
                 fp.EditMode = True
             End If
-            mDoubleClick = False
         End If
+        mDoubleClick = False
     End Sub
 
     ''' <summary>
