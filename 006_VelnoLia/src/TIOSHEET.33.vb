@@ -198,10 +198,9 @@ Partial Public Class TIOSHEET
         Dim mRow As Int32, mCol As Int32, mJun As Integer
         mRow = fpS.ActiveRowIndex
         mCol = fpS.ActiveColumnIndex
-        mJun = fpS.Cells(mRow, f.pos(JUNNO, True, True)).Value
-
         ' A negative row index means there is no active row, so nothing is processed.
         If mRow < 0 Then Exit Sub
+        mJun = fpS.Cells(mRow, f.pos(JUNNO, True, True)).Value
         ProcessCellLeave(mRow, mCol)
     End Sub
 
@@ -243,9 +242,9 @@ Partial Public Class TIOSHEET
         Dim mRow As Int32, mCol As Int32, mJun As Integer
         mRow = fpS.ActiveRowIndex
         mCol = fpS.ActiveColumnIndex
+        If mRow < 0 Then Exit Sub
         mJun = fpS.Cells(mRow, f.pos(JUNNO, True, True)).Value
 
-        If mRow < 0 Then Exit Sub
         ProcessCellLeave(mRow, e.Column)
     End Sub
 
@@ -303,10 +302,11 @@ Partial Public Class TIOSHEET
         ' If writing the change log fails, the error is swallowed and the new price mode is still
         ' saved and applied.
         Try
-            Dim Cn As New OleDb.OleDbConnection(config.ConnStr)
-            Cn.Open()
-            F작업로그기록(Cn, mDate & "-" & mJunNo, CStr("금액환경변경=>" & sender.Name), False, "", 0, mId)
-            Cn.Close()
+            Using Cn As New OleDb.OleDbConnection(config.ConnStr)
+                Cn.Open()
+                F작업로그기록(Cn, mDate & "-" & mJunNo, CStr("금액환경변경=>" & sender.Name), False, "", 0, mId)
+                Cn.Close()
+            End Using
         Catch mErr
         End Try
 
