@@ -351,6 +351,7 @@ Partial Public Class TIOSHEET
     Private Sub ctm공급자등록_Click(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles ctm공급자등록.Click
         Dim jjj As New frm복수공급자등록선택
         jjj.ShowDialog()
+        jjj.Dispose()
     End Sub
     Private Sub ctm견적서로인쇄_Click(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles ctm견적서로인쇄.Click
         aodz = True
