@@ -21,7 +21,6 @@ Partial Public Class TIOSHEET
         ' Starts at -1 so that it stays -1 when nothing is selected; two selected rows leave it at
         ' 1.
         Dim count As Integer = -1
-        kind복사읽기 = InWorkKind
         For row As Integer = 0 To fpS.RowCount - 1
             If fpS.IsSelected(row, 0) Then count += 1
         Next
@@ -57,6 +56,7 @@ Partial Public Class TIOSHEET
         ' One buffer is reused for every row; the Clone at the Add gives each stored row its own
         ' array, so later rows do not overwrite earlier entries.
         ReDim na(fpS.ColumnCount - 1)
+        kind복사읽기 = InWorkKind
         al복사읽기 = New ArrayList()
         For row As Integer = srow To erow
 
@@ -408,6 +408,7 @@ Partial Public Class TIOSHEET
         If owin.ShowDialog() = DialogResult.OK Then
             oConnection = New OleDbConnection(ConnStr)
             oConnection.Open()
+            Try
             oCommand = oConnection.CreateCommand
 
             oCommand.CommandText = "UPDATE TIO_RES SET TIO_DLVR_NM = ? " & _
@@ -445,7 +446,9 @@ Partial Public Class TIOSHEET
                 Return
             End If
 
-            oConnection.Close()
+            Finally
+                oConnection.Close()
+            End Try
 
             ' When aohx(True, False) returns False, aogr runs as the fallback; aohz runs in both
             ' cases.
