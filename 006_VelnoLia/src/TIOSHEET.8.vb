@@ -202,6 +202,7 @@ Partial Public Class TIOSHEET
                 dt날짜.Value = config.x가상시계
                 aoeo = True
             End If
+            cn2.Close()
             aoes.F달력표시(dt날짜.Value, False, False)
             ' mDate is written only after every check, so it holds the date actually shown.
             mDate = util.DTOC(dt날짜.Value, False, 0)
@@ -292,9 +293,11 @@ Partial Public Class TIOSHEET
             UpDownNO.Focus()
         Else
             ' On a failed save, the number goes back to mJunNo and GoNextRow runs.
+            aodi = True '여러번 들어오는것을 방지.
             UpDownNO.Value = mJunNo
             UpDownNO.Text = mJunNo
             GoNextRow(True, True)
+            aodi = False
         End If
     End Sub
 
@@ -354,9 +357,11 @@ Partial Public Class TIOSHEET
                 End Select
             End If
             If SaveData(False, False) = False Then
+                aode = False '여러번 들어오는것을 방지.
                 cb입력구분.SelectedIndex = 전표분류
                 GoNextRow(True, True)
                 Cursor = Cursors.Arrow
+                aode = True
                 Exit Sub
             End If
             Dim cn2 As New OleDbConnection(config.ConnStr)
@@ -364,9 +369,16 @@ Partial Public Class TIOSHEET
             aogf(cn2, False)
             cn2.Close()
         End If
-        ' When aogs refuses the type, the cursor is reset here. aoif(False) runs whenever aode is
-        ' true.
-        If aogs() = False Then Cursor = Cursors.Arrow
+        ' When aogs refuses the type, the combo, the type and the cursor are put back here, and
+        ' aode stays false so aoif(False) is skipped. aoif(False) runs whenever aode is true.
+        If aogs() = False Then
+            aode = False '여러번 들어오는것을 방지.
+            cb입력구분.SelectedIndex = 전표분류
+            InWork = ILUTIL.aInWork(원본콤보인덱스)
+            InWorkKind = ILUTIL.aInWorkKind(원본콤보인덱스)
+            F창제목(False)
+            Cursor = Cursors.Arrow
+        End If
         If aode Then
             aoif(False)
         Else
@@ -389,16 +401,16 @@ Partial Public Class TIOSHEET
         InWorkKind = ILUTIL.aInWorkKind(i)
 
         F창제목(False)
-        ' The empty Then branch lets the type through when svFJIJOM is 1 or the ASCAN result is 0
-        ' or less. Only otherwise is the message shown.
-        If config.svFJIJOM = 1 Or util.ASCAN(ILUTIL.a지점관련전표, InWorkKind) <= 0 Then
+        ' The empty Then branch lets the type through when svFJIJOM is 1 or the ASCAN result is
+        ' below 0. Only otherwise is the message shown.
+        If config.svFJIJOM = 1 Or util.ASCAN(ILUTIL.a지점관련전표, InWorkKind) < 0 Then
         Else
             MsgBox(systemOK(32900))
             aogs = False
             Exit Function
         End If
         ' Types 15, 16 and 20 are refused unless svFJEJO is 1.
-        If config.svFJEJO <> 1 And util.ASCAN(New Integer() {15, 16, 20}, InWorkKind) > 0 Then
+        If config.svFJEJO <> 1 And util.ASCAN(New Integer() {15, 16, 20}, InWorkKind) > -1 Then
             MsgBox(systemOK(32994))
             aogs = False
             Exit Function
