@@ -43,11 +43,11 @@ Partial Public Class TIOSHEET
             mSNO = fpS.Cells(mSel, f.pos("TJ1ZSNO", True, True)).Value
             mVCODE = fpS.Cells(mSel, f.pos("TJ1ZVCODE", True, True)).Value
             ' These values come from the displayed text through DRVAL, not from the cell Value.
-            ' The VAT amount is read from the TJ1AVatRate column and later written to TJ1AVAT.
+            ' The VAT amount is read from the TJ1AVAT column and later written back to TJ1AVAT.
             mEA = DRVAL(fpS.Cells(mSel, f.pos("TJ1ZEA", True, True)).Text, True)
             mPR = DRVAL(fpS.Cells(mSel, f.pos("TJ1ZPR", True, True)).Text, True)
             mGUMVALUE = DRVAL(fpS.Cells(mSel, f.pos("TJ1ZGUM", True, True)).Text, True)
-            mVATVALUE = DRVAL(fpS.Cells(mSel, f.pos("TJ1AVatRate", True, True)).Text, True)
+            mVATVALUE = DRVAL(fpS.Cells(mSel, f.pos("TJ1AVAT", True, True)).Text, True)
             mBillRemrk = fpS.Cells(mSel, f.pos("TJ1ZBIGO", True, True)).Text
             mTaxBill = DRVAL(fpS.Cells(mSel, f.pos("TJ1ZTAXBILL", True, True)).Text, True)
             mVATBASE = fpS.Cells(mSel, f.pos("TJ1AVATBASE", True, True)).Text
