@@ -84,7 +84,7 @@ Partial Public Class TIOSHEET
             bt세금서.Enabled = False
 
             ctm거래처최근거래로입력.Enabled = isEdit And config.ChkPass(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3374976), 9, "")
-            ctm거래처최근거래.Enabled = ctm거래처최근거래.Enabled
+            ctm거래처최근거래.Enabled = ctm거래처최근거래로입력.Enabled
             bt조회.Enabled = ctm거래처최근거래.Enabled
             ctm품목최근거래.Enabled = isEdit And config.ChkPass(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3374984), 23, "")
             ctm거래처품목최근거래.Enabled = isEdit And ctm거래처최근거래.Enabled AndAlso ctm품목최근거래.Enabled
