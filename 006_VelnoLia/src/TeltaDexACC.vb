@@ -95,7 +95,7 @@ Public Class TeltaDexACC
     ''' <summary>
     ''' Selects all the text so that typing replaces it.
     ''' </summary>
-    Private Sub tb_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb계좌번호.GotFocus, tb계좌조회아이디.GotFocus, tb계좌조회아이디.GotFocus
+    Private Sub tb_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb계좌번호.GotFocus, tb계좌조회아이디.GotFocus, tb계좌조회암호.GotFocus
         Dim t As TextBox
         t = sender
         t.SelectAll()
