@@ -90,7 +90,9 @@ Public Class TeltaDexCrypt
 		Dim pro As New Process()
 		' Process.Start returns at once without waiting, so OUTPUT.XML may not be written yet when
 		' this sub ends.
-		Process.Start(di)
+		Using started As Process = Process.Start(di)
+		End Using
+		pro.Dispose()
 		
 	End Sub
 	
