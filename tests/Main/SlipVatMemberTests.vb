@@ -148,4 +148,23 @@ Public Class SlipVatMemberTests
             ProgramStart.Run(config.ConnStr, "DROP TABLE MISU")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A short notice (MainUt.F공지문자발송, up to 80 bytes) goes into the SMS server's SMS_MSG with the receiver, the
+    ''' text and the two memos in their own columns; the caller's tag (here "Naver") is not sent as the sender number.
+    ''' </summary>
+    <Fact>
+    Public Sub 공지문자발송_단문은_SMS_MSG에_받는번호와_메모와_함께_넣는다()
+        Dim saved As String = config.SMSConnStr
+        config.SMSConnStr = config.ConnStr
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE SMS_MSG (SEQ COUNTER, NAME VARCHAR(20), SUBJECT VARCHAR(20), MSG_BODY VARCHAR(160), SEND_PHONE VARCHAR(20), DEST_PHONE VARCHAR(20), REQ_DATE DATETIME, status_code VARCHAR(2), PRIORITY INTEGER, CMID DATETIME, MTYPE VARCHAR(2), ID VARCHAR(10), ASP_UNDEFINED2 VARCHAR(160), ASP_UNDEFINED3 VARCHAR(160), ASP_UNDEFINED4 VARCHAR(160), ASP_UNDEFINED5 VARCHAR(160), ASP_UNDEFINED VARCHAR(160), ASP_UNDEFINED7 VARCHAR(160))")
+        Try
+            Assert.NotEqual(-1, MainUt.F공지문자발송({"010-1234-5678"}, "주문이 접수되었습니다", "수신처", "비고", "Naver", False))
+            Assert.Equal("010-1234-5678||주문이 접수되었습니다|수신처|비고|Y", CStr(ProgramStart.Run(config.ConnStr, "SELECT DEST_PHONE || '|' || SEND_PHONE || '|' || MSG_BODY || '|' || ASP_UNDEFINED2 || '|' || ASP_UNDEFINED4 || '|' || ASP_UNDEFINED7 FROM SMS_MSG")))
+        Finally
+            ProgramStart.Run(config.ConnStr, "DROP TABLE SMS_MSG")
+            config.SMSConnStr = saved
+        End Try
+    End Sub
+
 End Class
