@@ -167,4 +167,22 @@ Public Class SlipVatMemberTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A long notice (over 80 bytes) goes into the LMS server's SC_TRAN with the two memos and the postpaid mark 99
+    ''' in their own columns.
+    ''' </summary>
+    <Fact>
+    Public Sub 공지문자발송_장문은_SC_TRAN에_넣는다()
+        Dim saved As String = config.LMSConnStr
+        config.LMSConnStr = config.ConnStr
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE SC_TRAN (ID COUNTER, SUBJECT VARCHAR(60), SEND_NUMBER VARCHAR(15), SEND_NAME VARCHAR(15), SMS_TEXT VARCHAR(2000), REQUEST_TIME DATETIME, MSG_TYPE VARCHAR(2), RESERVED1 VARCHAR(2), SMS_ID VARCHAR(10), ASP_UNDEFINED2 VARCHAR(32), ASP_UNDEFINED3 VARCHAR(32), ASP_UNDEFINED4 VARCHAR(32), ASP_UNDEFINED5 VARCHAR(32), ASP_UNDEFINED VARCHAR(32), ASP_UNDEFINED6 VARCHAR(20))")
+        Try
+            Assert.NotEqual(-1, MainUt.F공지문자발송({"010-1234-5678"}, New String("a"c, 100), "수신처", "비고", "02-123-4567", False))
+            Assert.Equal("수신처|비고|99", CStr(ProgramStart.Run(config.ConnStr, "SELECT ASP_UNDEFINED2 || '|' || ASP_UNDEFINED4 || '|' || ASP_UNDEFINED6 FROM SC_TRAN")))
+        Finally
+            ProgramStart.Run(config.ConnStr, "DROP TABLE SC_TRAN")
+            config.LMSConnStr = saved
+        End Try
+    End Sub
+
 End Class
