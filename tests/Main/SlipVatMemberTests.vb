@@ -185,4 +185,9 @@ Public Class SlipVatMemberTests
         End Try
     End Sub
 
+    ''' <summary>The amount in words (util.Number2Hangle, as the estimate prints it) names the ten-thousand unit once.</summary>
+    <Fact>
+    Public Sub Number2Hangle_십만은_만을_한번_쓴다()
+        Assert.Equal("일십만", util.Number2Hangle(100000))
+    End Sub
 End Class
