@@ -246,6 +246,7 @@ Public Class PANIL
 		Dim cnt As Integer = Val(SUBS(초기, 1, 2))
 		If Not CHK_FORM(cnt, arrFORM출력정보.GetUpperBound(0), 초기, "") Then
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
+			Call ckBtn(False)
 			Exit Sub
 		End If
 
@@ -302,6 +303,7 @@ Public Class PANIL
 		frm인쇄폼.fp정의(True, True)
         Dim conn As New System.Data.OleDb.OleDbConnection(ConnStr)
         conn.Open()
+        Try
         Dim 자료prov As OleDbDataAdapter
         Dim 자료seto As System.Data.DataTable
         Dim 자료sum As System.Data.DataTable
@@ -340,9 +342,10 @@ Public Class PANIL
             .SubTitle = New String() {YEAR4(dt1Protect) & " - " & YEAR4(dt2Protect), SUBS(cb출력정렬.Text, 4, 10000000), P정렬범위(corr, tb거래처시작범위.Text, tb거래처끝범위.Text, False, False)} '거래처범위
             If ck품목별매입처집계.Checked Then
                 selto = "SELECT BNO, IsDay, ANO,DCODE,GCODE,PCODE, Sum(매수량)as 매수량, Sum(외화금액)as 외화금액, Sum(매출금액)as 매출금액, Sum(Vat금액)as Vat금액, 단위코드, SJCODE, JIP FROM SUMIL  WHERE ANO Like " & drLEFT(dt1Protect, 5) & " And ANO<= " & dt2Protect & " And GCODE Like " & 코드조건
+                selto &= " GROUP BY BNO, IsDay, ANO, DCODE, GCODE, PCODE, 단위코드, SJCODE, JIP"
                 selto = UNION_ALL_전표(sect난수, sect코드, selto, 1)
             Else
-                selto = "SELECT BNO, IsDay, ANO,DCODE,GCODE,PCODE, 매수량, 외화금액, 매출금액, Vat금액, 단위코드, SJCODE, JIP FROM SUMIL  WHERE ANO Like " & kind시작.Value & " And ANO<= " & kind끝.Value & " And GCODE Like " & 코드조건
+                selto = "SELECT BNO, IsDay, ANO,DCODE,GCODE,PCODE, 매수량, 외화금액, 매출금액, Vat금액, 단위코드, SJCODE, JIP FROM SUMIL  WHERE ANO Like " & drLEFT(dt1Protect, 5) & " And ANO<= " & dt2Protect & " And GCODE Like " & 코드조건
             End If
 
             자료prov = New OleDbDataAdapter(selto, conn)
@@ -350,7 +353,7 @@ Public Class PANIL
             자료prov.Fill(자료sum)
 
             Dim seto000 As New System.Data.DataTable
-            selto = "SELECT BONNO, Day(ANO) As IsDay, Sum(금일대차) AS 금일대차 FROM SUMGE  WHERE ANO Like " & drLEFT(dt2Protect, 2)
+            selto = "SELECT BONNO, Day(ANO) As IsDay, Sum(금일대차) AS 금일대차 FROM SUMGE  WHERE ANO Like " & drLEFT(dt2Protect, 2) & " GROUP BY BONNO, Day(ANO)"
             자료prov = New OleDbDataAdapter(selto, conn)
             자료prov.Fill(seto000)
             dvADJ = New DataView(seto000)
@@ -372,7 +375,7 @@ Public Class PANIL
             End Try
             dvFILTER = New DataView(dtFILTER)
             dvFILTER.RowStateFilter = DataViewRowState.CurrentRows
-            dvFILTER.RowFilter = "BONNO Like " & drLEFT(dt1Protect, 5) & " And ANO<= " & dt2Protect & ""
+            dvFILTER.RowFilter = "ANO Like " & drLEFT(dt1Protect, 5) & " And ANO<= " & dt2Protect & ""
             dvLDP = New DataView(dtFILTER)
             dvLDP.RowStateFilter = DataViewRowState.CurrentRows
             dvLDP.Sort = "ANO"
@@ -797,7 +800,9 @@ Public Class PANIL
                 Next
             Next j
         End With
+        Finally
         conn.Close()
+        End Try
         '============
         Dim 정열(0) As SortInfo
         Dim FILD As String
