@@ -300,7 +300,7 @@ Public Class [POST]
             req.Referer = "http://www.clinic-soft.example"
             Using result As System.Net.WebResponse = req.GetResponse()
                 Dim resultStream As System.IO.Stream = result.GetResponseStream()
-                resultStream.WriteTimeout = 5000
+                resultStream.ReadTimeout = 5000
                 fileResult = New System.IO.StreamReader(resultStream)
                 oDS.ReadXml(fileResult)
                 fileResult.Close()
@@ -318,7 +318,7 @@ Public Class [POST]
         FpS.RowCount = 0
         FpS.RowCount = oDT.Rows.Count
         If oDT.Rows.Count = 1 And oDT.Rows(0).Item(0).ToString.Trim.Length = 0 Then
-
+            FpS.RowCount = 0
             MsgBox("검색된 데이타가 없습니다", MsgBoxStyle.Information, "확인")
             Return False
         End If
@@ -637,7 +637,7 @@ Public Class [POST]
             req.Referer = "http://www.clinic-soft.example"
             Using result As System.Net.WebResponse = req.GetResponse()
                 Dim resultStream As System.IO.Stream = result.GetResponseStream()
-                resultStream.WriteTimeout = 5000
+                resultStream.ReadTimeout = 5000
                 fileResult = New System.IO.StreamReader(resultStream)
                 oDS.ReadXml(fileResult)
                 fileResult.Close()
