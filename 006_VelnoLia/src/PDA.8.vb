@@ -69,6 +69,7 @@ Partial Public Class PDA
         End If
 
         cn.Open()
+        Try
 
         dtMain = New DataTable()
         Dim Sql_BASE As String
@@ -89,7 +90,9 @@ Partial Public Class PDA
             da.Fill(dtMain)
         Next
 
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         ar거래처코드거래처번호 = New ArrayList
 
@@ -181,6 +184,7 @@ Partial Public Class PDA
         End If
 
         cn.Open()
+        Try
 
 
         '1.매출처지정 = > 매출처별 거래처매출품번이 복수개의 거래처에 적용됨, 가장 최근 거래처번호의 매출단가
@@ -212,7 +216,9 @@ Partial Public Class PDA
         ' logged.
         util.DebugToFile("ck최종매출반품생략 " & ck최종매출반품생략.Checked.ToString & vbCrLf & sql, False)
 
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         ar거래처번호거품번 = New ArrayList
 
@@ -359,6 +365,7 @@ Partial Public Class PDA
         iStartYY = dt2.Value.Year
 
         cn.Open()
+        Try
 
 
         ' airn is replaced on every call, so headers from an earlier run are dropped, while airu
@@ -377,6 +384,9 @@ Partial Public Class PDA
             da = New OleDbDataAdapter(sql, cn)
             da.Fill(airn)
         Next
+        Finally
+            cn.Close()
+        End Try
 
         PBar1.Maximum = airn.Rows.Count
         aisa = 0
