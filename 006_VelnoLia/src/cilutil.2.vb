@@ -155,7 +155,7 @@ Partial Public Class Cilutil
 
                 Frm.RET_BIGO = RET_BIGO
                 Frm.MinimizeBox = False
-                Frm.ShowDialog()
+                If Frm.ShowDialog() <> DialogResult.OK Then Frm.Dispose() : Exit Sub
                 If MainUt.F특수업종(39) Then
                     oTio.fpS.Cells(mSel, oTio.f.pos("비고", True, True)).Text = Frm.cGet
                 Else
