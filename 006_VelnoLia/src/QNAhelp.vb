@@ -132,7 +132,10 @@ Public Class QNAhelp
     End Sub
 
     Private Sub ctm다음_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm다음.Click
-        web.GoForward()
+        Try
+            web.GoForward()
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub ctm홈_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm홈.Click
