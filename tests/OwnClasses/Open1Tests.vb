@@ -271,4 +271,35 @@ Public Class Open1Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The login window's password change (PassdwordChange, modal, as LOGO2015's button opens it): a user whose ID is
+    ''' letters, with the right old password and a new one typed twice, gets the new password stored.
+    ''' </summary>
+    <Fact>
+    Public Sub 비밀번호변경창이_영문아이디의_비밀번호를_바꾼다()
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE 시스템암호 (사용자ID nvarchar(20), 패스워드 nvarchar(20))")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO 시스템암호 VALUES ('KIM', 'OLD1')")
+        ProgramStart.Thrown.Clear()
+        Dim dlg As New PassdwordChange
+        Try
+            dlg.tb아이디.Text = "KIM"
+            dlg.tb패스워드.Text = "old1"
+            dlg.tb새패스워드.Text = "new1"
+            dlg.tb새패스워드확인용.Text = "new1"
+            ProgramStart.Answering(Function(f) f Is dlg, Sub(f)
+                                                             Try
+                                                                 dlg.bt변경.PerformClick()
+                                                             Catch ex As Exception
+                                                                 ProgramStart.Thrown.Add(ex.GetType().Name & ": " & ex.Message)
+                                                                 dlg.Close()
+                                                             End Try
+                                                         End Sub, Sub() dlg.ShowDialog())
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal("NEW1", ProgramStart.Run(ProgramStart.Database, "SELECT 패스워드 FROM 시스템암호 WHERE 사용자ID = ?", "KIM"))
+        Finally
+            dlg.Dispose()
+            ProgramStart.Run(ProgramStart.Database, "DROP TABLE 시스템암호")
+        End Try
+    End Sub
+
 End Class
