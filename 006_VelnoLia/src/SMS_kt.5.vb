@@ -166,10 +166,10 @@ Partial Public Class SMS_kt
             Dim strToNum As String
             Dim strCID As String
             Dim nRetCommand As Integer
-            strTime = CStr(g_pKTPhone.GetData_OfflineCallLogList(nUserID, a, "ktcid_linetype"))
+            strTime = CStr(g_pKTPhone.GetData_OfflineCallLogList(nUserID, a, "strTime"))
             strFromNum = CStr(g_pKTPhone.GetData_OfflineCallLogList(nUserID, a, "strFromNum"))
             strToNum = CStr(g_pKTPhone.GetData_OfflineCallLogList(nUserID, a, "strToNum"))
-            strCID = CStr(g_pKTPhone.GetData_OfflineCallLogList(nUserID, a, "nRetCommand"))
+            strCID = CStr(g_pKTPhone.GetData_OfflineCallLogList(nUserID, a, "strCID"))
             nRetCommand = CInt(g_pKTPhone.GetData_OfflineCallLogList(nUserID, a, "nLine"))
 
             AddUserMsg("strTime:" & strTime & " strFromNum " & strFromNum & " strToNum: " & strToNum _
@@ -248,15 +248,15 @@ Partial Public Class SMS_kt
 
 
     Private Sub lstitem_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles FpItem.CellClick
-        ' Columns 4, 1 and 3 are the cells that CID읽기DB fills, so this handler depends on that
+        ' Columns 4, 1, 2 and 3 are the cells that CID읽기DB fills, so this handler depends on that
         ' column layout.
         If lstitem.RowCount = 0 Then Exit Sub
         Dim row As Integer
         row = e.Row
         m_nFPrevPartner = CInt(drVAL(lstitem.Cells(row, 4).Text, True))
         m_strFPrevPartnerMsg = lstitem.Cells(row, 1).Text
-        tb휴대폰번호.Text = lstitem.Cells(row, 1).Text
-        tb전화걸기1.Text = lstitem.Cells(row, 1).Text
+        tb휴대폰번호.Text = lstitem.Cells(row, 2).Text
+        tb전화걸기1.Text = lstitem.Cells(row, 2).Text
         tb수신처메모.Text = lstitem.Cells(row, 3).Text
         ' Without a partner, the text from column 1 is shown as the partner info and the
         ' recent-history grid is emptied instead of running a search.
@@ -332,16 +332,16 @@ Partial Public Class SMS_kt
             dtpFromDate = config.svSTARTYEAR & "-01-01"
         End If
 
-        ' The SQL Server query matches the start date as a text prefix of FromTime, while the
+        ' The SQL Server query keeps rows whose FromTime is on or after the start date, while the
         ' other query compares whole days with DateDiff.
         If XDB = "SQL서버" Then
             drSQL = "set dateformat ymd; " & _
-                    "select top count num as 고유번호, FromTime as 시각, FromNum as 전화, ToWho as 담당자, ToNum as 사업장, MSG as 내용 " & _
+                    "select top 500 num as 고유번호, FromTime as 시각, FromNum as 전화, ToWho as 담당자, ToNum as 사업장, MSG as 내용 " & _
                     "from [svDr_tbCallerHst] " & _
-                    "where  FromTime LIKE '" & dtpFromDate & "%' AND TMS = 1 " & _
+                    "where  FromTime >= '" & dtpFromDate & "' AND TMS = 1 " & _
                     " order by FromTime desc "
         Else
-            drSQL = "select top 500 FromTime as 시각, ruax([FromNum]) as 전화 ,ruax([ToNum]) as 사업장, ruax([MSG]) as 내용 " & _
+            drSQL = "select top 500 num as 고유번호, FromTime as 시각, ruax([FromNum]) as 전화 ,ruax([ToNum]) as 사업장, ruax([MSG]) as 내용 " & _
                     "from [svDr_tbCallerHst] " & _
                     " where DateDiff('D', FromTime, #" & dtpFromDate & "#) < 1 " & _
                     " order by FromTime desc "
