@@ -378,16 +378,13 @@ Public Class SEL_CUST
     End Sub
 
     Private Sub bt제외_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt제외.Click
-        Dim ItemSelected As Integer
         Dim I As Integer
 
         If ListView1.Items.Count = 0 Then Exit Sub
         If ListView1.SelectedIndices.Count = 0 Then Exit Sub
-        For Each I In ListView1.SelectedIndices
-            ItemSelected = I
+        For I = ListView1.SelectedIndices.Count - 1 To 0 Step -1
+            ListView1.Items(ListView1.SelectedIndices(I)).Remove()
         Next
-
-        ListView1.Items(ItemSelected).Remove()
     End Sub
 
     Private Sub bt선택완료_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt선택완료.Click
