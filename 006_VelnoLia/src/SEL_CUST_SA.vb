@@ -396,6 +396,7 @@ SKIPFSTA:
 
         Me.Cursor = Cursors.WaitCursor
         CUSTCONN.Open()
+        Try
 
         '----SAMAST테이블을 참조하여 조회-----------------------------
         Dim WN() As String
@@ -431,8 +432,10 @@ SKIPFSTA:
 SKIPFSTA:
         Loop
 
-        CUSTREAD.Close()
-        CUSTCONN.Close()
+        Finally
+            If CUSTREAD IsNot Nothing AndAlso Not CUSTREAD.IsClosed Then CUSTREAD.Close()
+            CUSTCONN.Close()
+        End Try
 
         chkFirst = False
         ck전체선택.Checked = True
@@ -445,6 +448,7 @@ SKIPFSTA:
 
         Me.Cursor = Cursors.WaitCursor
         CUSTCONN.Open()
+        Try
 
         '----MEMBERM테이블을 참조하여 조회-----------------------------
         Dim WN() As String
@@ -480,8 +484,10 @@ SKIPFSTA:
 SKIPFSTA:
         Loop
 
-        CUSTREAD.Close()
-        CUSTCONN.Close()
+        Finally
+            If CUSTREAD IsNot Nothing AndAlso Not CUSTREAD.IsClosed Then CUSTREAD.Close()
+            CUSTCONN.Close()
+        End Try
 
         chkFirst = False
         ck전체선택.Checked = True
