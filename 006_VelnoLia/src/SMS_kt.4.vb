@@ -32,10 +32,12 @@ Dim ex As System.Exception
       Exit Sub
     End Try
    End If
+  Else
+   Exit Sub
   End If
 
-  ' The column count is reset to the size of alyn.spFIELD and the save marker is cleared even when
-  ' the dialog was cancelled. With an upper bound of 7, for example, the sheet
+  ' The column count is reset to the size of alyn.spFIELD and the save marker is cleared once a
+  ' file was chosen. With an upper bound of 7, for example, the sheet
   ' gets 8 columns.
   fpS.ColumnCount = alyn.spFIELD.GetUpperBound(0) + 1
   bt저장.BackColor = Color.Transparent : bt저장.ForeColor = Color.Black
