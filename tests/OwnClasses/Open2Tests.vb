@@ -120,4 +120,50 @@ Public Class Open2Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The customer, employee and card picker (SEL_CUST_SA), opened before its sort choices are stored: Load reaches its
+    ''' end with the default choices (customer 6, employee 2, card 1).
+    ''' </summary>
+    <Fact>
+    Public Sub 복수거래처선택_처음_열면_기본_정렬로_열린다()
+        util.cfg("옵션거래처마스타", "")
+        Dim s As SEL_CUST_SA = CType(Open(New SEL_CUST_SA), SEL_CUST_SA)
+        Try
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal({6, 2, 1}, {s.cb거래처정렬.SelectedIndex, s.cb사원정렬.SelectedIndex, s.cb명함정렬.SelectedIndex})
+            Assert.EndsWith("별로 출력", s.rd사원.Text) ' Load's last step
+        Finally
+            Done(s)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The item picker (SEL_ITEM) and the customer picker (SEL_CUST): 제외 takes every selected row out of the list, and
+    ''' none while no row is selected.
+    ''' </summary>
+    <Fact>
+    Public Sub 선택창의_제외는_선택한_행만_뺀다()
+        Dim rows = Function(l As ListView) String.Join(",", l.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Dim it As SEL_ITEM = CType(Open(New SEL_ITEM), SEL_ITEM)
+        Try
+            For Each t In {"가", "나", "다"} : it.ListView1.Items.Add(t) : Next
+            it.ListView1.Items(0).Selected = True : it.ListView1.Items(2).Selected = True
+            it.bt제외.PerformClick()
+            Assert.Equal("나", rows(it.ListView1))
+        Finally
+            Done(it)
+        End Try
+        Dim c As SEL_CUST = CType(Open(New SEL_CUST), SEL_CUST)
+        Try
+            For Each t In {"가", "나", "다"} : c.ListView1.Items.Add(t) : Next
+            c.bt제외.PerformClick()
+            Assert.Equal("가,나,다", rows(c.ListView1))
+            c.ListView1.Items(0).Selected = True : c.ListView1.Items(2).Selected = True
+            c.bt제외.PerformClick()
+            Assert.Equal("나", rows(c.ListView1))
+        Finally
+            Done(c)
+        End Try
+    End Sub
+
 End Class
