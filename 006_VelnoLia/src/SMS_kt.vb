@@ -145,9 +145,9 @@ Partial Public Class SMS_kt
 #End Region
 
         cb읽을날짜수.Items.Clear()
-        ' The loop adds 33 items, for -1 through 31. The first two are then relabelled, so index k
-        ' shows "k-1 일" from index 2 on. For example, index 8 shows "7 일".
-        For i = -1 To 31
+        ' The loop adds 33 items, for 0 through 32. The first two are then relabelled, so index k
+        ' shows "k 일" from index 2 on, the days it reads back. For example, index 8 shows "8 일".
+        For i = 0 To 32
             cb읽을날짜수.Items.Add(i & " 일")
         Next
         cb읽을날짜수.Items(0) = "제한없음"
