@@ -80,4 +80,26 @@ Public Class MainViewTests
         Assert.False(IO.File.Exists(stale))
     End Sub
 
+    ''' <summary>
+    ''' SMS_kt_New's caller lookup (CID거래처검색) finds the customer whose phone the incoming number is and writes its
+    ''' name and key into the call log suSMS.
+    ''' </summary>
+    <Fact>
+    Public Sub 걸려온_번호의_거래처가_수신기록에_남는다()
+        ProgramStart.BehindLicenceCheck()
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE 상호 (KEY INTEGER, 상호 TEXT(50), 유선전1 TEXT(20), 유선전2 TEXT(20), 유선전3 TEXT(20), 팩스번호 TEXT(20))")
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE suSMS (kTime TEXT(20), s발신전화 TEXT(20), s수신전화 TEXT(20), s상호 TEXT(50), s상태 TEXT(20), s고객ID INTEGER, s직원 TEXT(20))")
+        Try
+            ProgramStart.Run(config.ConnStr, "INSERT INTO 상호 (KEY, 상호, 유선전1) VALUES (7, '한빛상사', '0212345678')")
+            Using f As New SMS_kt_New
+                f.CID거래처검색("2024-03-05 10:00", "0212345678", "0311112222")
+            End Using
+            Assert.Equal("한빛상사", CStr(ProgramStart.Run(config.ConnStr, "SELECT s상호 FROM suSMS")))
+            Assert.Equal(7, CInt(ProgramStart.Run(config.ConnStr, "SELECT s고객ID FROM suSMS")))
+        Finally
+            ProgramStart.Run(config.ConnStr, "DROP TABLE 상호")
+            ProgramStart.Run(config.ConnStr, "DROP TABLE suSMS")
+        End Try
+    End Sub
+
 End Class
