@@ -102,4 +102,26 @@ Public Class MainViewTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' SMS_kt_New's customer panel (amim) shows the picked customer's amap row: its phone and fax go into the info box.
+    ''' </summary>
+    <Fact>
+    Public Sub 고른_거래처의_전화와_팩스가_거래처정보에_나온다()
+        ProgramStart.BehindLicenceCheck()
+        Dim cols As String = "프리束寬 INTEGER, 프리束거래처 TEXT(50), 프리束수신처 TEXT(20), 전화번호 TEXT(20), FAX번호 TEXT(20), 주문관련주의사항 TEXT(50), 계산서관련사항 TEXT(50), 반품정책 TEXT(50), 원가결정방식 TEXT(50), 거래처신뢰도 TEXT(50)"
+        For n = 1 To 4
+            cols &= ", 담당자" & n & " TEXT(20), 담당자" & n & "전화 TEXT(20)"
+        Next
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE amap (" & cols & ")")
+        Try
+            ProgramStart.Run(config.ConnStr, "INSERT INTO amap (프리束寬, 프리束거래처, 전화번호, FAX번호) VALUES (7, '한빛상사', '02-123-4567', '02-123-4568')")
+            Using f As New SMS_kt_New
+                GetType(SMS_kt_New).GetMethod("amim", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {7})
+                Assert.Contains("전화:02-123-4567 FAX:02-123-4568", f.tb거래처정보.Text)
+            End Using
+        Finally
+            ProgramStart.Run(config.ConnStr, "DROP TABLE amap")
+        End Try
+    End Sub
+
 End Class
