@@ -802,7 +802,7 @@ Public Class SetupKEYLOCK
     End Sub
     Public Function F서버테스트(Optional ByVal is메시지 As Boolean = True) As Boolean
         If tb데이타소스.Text.Trim = "" Or tb데이타베이스.Text.Trim = "" Or tb아이디.Text.Trim = "" Or tb패스워드.Text.Trim = "" Then
-            MsgBox("암호를 제외한 나머지 연결문자열은 반드시 입력이 되어야 합니다.", MsgBoxStyle.Critical, "클라우드 연결압축풀기")
+            If is메시지 Then MsgBox("암호를 제외한 나머지 연결문자열은 반드시 입력이 되어야 합니다.", MsgBoxStyle.Critical, "클라우드 연결압축풀기")
 
             Exit Function
         End If
