@@ -896,6 +896,7 @@ Public Class SetupKEYLOCK
 
             Catch ex As Exception
                 MsgBox(ex.Message)
+                conn.Close()
             End Try
 
             Return False
