@@ -47,7 +47,7 @@ Public Class SetupKEYLOCK
         lb설치폴더.Text = "C:\FENRETEC"
         dlg설치폴더.SelectedPath = lb설치폴더.Text
         lbMDB폴더.Text = "C:\FENRETEC"
-        dlgMDB폴더.SelectedPath = lb설치폴더.Text
+        dlgMDB폴더.SelectedPath = lbMDB폴더.Text
         tbYear.Maximum = Val(YEAR4(drLEFT(DTOC(Today, False, 0), 2)))
         tbYear.Text = 2000
 
