@@ -1162,6 +1162,7 @@ Public Class SetupKEYLOCK
         End With
 
         obShortcut = Nothing
+        Return True
 
     End Function
 
@@ -1187,6 +1188,7 @@ Public Class SetupKEYLOCK
         End With
 
         obShortcut = Nothing
+        Return True
 
     End Function
     Public Function F업데이터바로가기링크(ByVal lb설치폴더 As String) As Boolean
@@ -1211,6 +1213,7 @@ Public Class SetupKEYLOCK
         End With
 
         obShortcut = Nothing
+        Return True
 
     End Function
     Public Function sv(ByVal cField As String, Optional ByVal newData As String = "")
