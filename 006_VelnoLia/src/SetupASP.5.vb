@@ -572,6 +572,7 @@ Partial Public Class SetupASP
         End With
 
         mysc = Nothing
+        Return True
 
     End Function
     '
@@ -600,6 +601,7 @@ Partial Public Class SetupASP
         End With
 
         mysc = Nothing
+        Return True
 
     End Function
 
