@@ -306,8 +306,8 @@ Partial Public Class SetupASP
 
     ''' <summary>
     ''' Shows the licence dialog. On OK, today's date, formatted with Korean year, month and day
-    ''' markers and followed by KOR2, is saved through cfg under CFGDB. Any other result closes the
-    ''' wizard.
+    ''' markers and followed by KOR2, is saved through cfg under CFGDB, and True is returned. Any other
+    ''' result closes the wizard and returns False.
     ''' </summary>
     Public Function F소프트웨어약관동의체크() As Boolean
 
@@ -315,6 +315,7 @@ Partial Public Class SetupASP
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim 동의날짜 As String = Format(Now(), "yyyy년MM월dd일") + KOR2
             cfg(CFGDB, 동의날짜)
+            Return True
         Else
             Close()
         End If

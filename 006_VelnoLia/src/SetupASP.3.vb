@@ -189,7 +189,7 @@ Partial Public Class SetupASP
     Private Sub bt설치시작_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt설치시작.Click
         ' Nothing in the handler runs unless e6EgGHlmH(16608) returns True.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(16608) Then
-            F소프트웨어약관동의체크()
+            If Not F소프트웨어약관동의체크() Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
 
             Dim bDB존재체크 As Boolean
