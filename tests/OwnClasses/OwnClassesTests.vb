@@ -348,4 +348,32 @@ Public Class OwnClassesTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The item line of the printed statement (TGPR.F품목란, as F인쇄 calls it for each sorted entry {코드, 품번, …, 단가 = the
+    ''' quantity at 7, …}) over a column table of 소분류명 (width 8) and 총수량 (width 6): each column keeps its width and the
+    ''' total-quantity column shows the entry's quantity.
+    ''' </summary>
+    <Fact>
+    Public Sub 거래명세표_품목줄은_칸폭을_지키고_총수량을_찍는다()
+        Dim connStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), "ITEM_" & Guid.NewGuid.ToString("N") & ".mdb")
+        Dim cat As New ADOX.Catalog
+        cat.Create(connStr)
+        ProgramStart.Run(connStr, "CREATE TABLE ITEM (제외코드 INTEGER, 소분류명 TEXT(20), 단위 TEXT(10))")
+        ProgramStart.Run(connStr, "INSERT INTO ITEM (제외코드, 소분류명, 단위) VALUES (?, ?, ?)", 7701, "Pen", "EA")
+        Using f As New TGPR
+            GetType(TGPR).GetField("anqv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, New Object(,) {{"소분류명", 8, "", ""}, {"총수량", 6, "", ""}})
+            Dim entry As Object() = {1, 7701, 0, 0, "", "연필", 1, 5D, "5", "", "", 0D, "", 0D, "", 1, 0, "", 0D, ""}
+            Dim m = GetType(TGPR).GetMethod("F품목란")
+            config.xItem최근읽은코드 = 0
+            Using cn = CType(Activator.CreateInstance(m.GetParameters()(0).ParameterType, connStr), IDbConnection)
+                cn.Open()
+                Dim line As String = CStr(m.Invoke(f, New Object() {cn, New ArrayList From {entry}, 0}))
+                Assert.Equal("Pen     ", line.Substring(0, 8))
+                Assert.Equal(14, line.Length)
+                Assert.Equal("5", line.Substring(8).Trim())
+            End Using
+            config.xItem최근읽은코드 = 0
+        End Using
+    End Sub
+
 End Class
