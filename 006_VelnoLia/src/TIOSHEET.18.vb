@@ -332,7 +332,7 @@ Partial Public Class TIOSHEET
             Exit Sub
         End If
         ' Unless svFJIJOM is 1, kinds found in a지점관련전표 are refused.
-        If config.svFJIJOM <> 1 And util.ASCAN(ILUTIL.a지점관련전표, InWorkKind) > 0 Then
+        If config.svFJIJOM <> 1 And util.ASCAN(ILUTIL.a지점관련전표, InWorkKind) > -1 Then
             '본점으로 지정된 경우는 제외  FJIJOM:1
             '지점전표 차단
             nConn.Close()
