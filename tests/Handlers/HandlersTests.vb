@@ -116,6 +116,31 @@ Public Class HandlersTests
     End Sub
 
     ''' <summary>
+    ''' A user not allowed the fixed-staff slips (svFJEJO not 1) who picks slip type 15 in the type combo is refused:
+    ''' the combo and the slip type go back to the type shown before, and no new slip is started.
+    ''' </summary>
+    <Fact>
+    Public Sub TIOSHEET_거절된_입력구분은_되돌아간다()
+        Dim saved = {ILUTIL.aComKind제품별콤보, config.svFJEJO}
+        Dim f As New TIOSHEET
+        Try
+            ' The combo lists the kinds as Load lists them, here the kinds in their original order.
+            ILUTIL.aComKind제품별콤보 = ILUTIL.aComKind원본
+            config.svFJEJO = 0
+            f.InWorkKind = 1
+            f.cb입력구분.DataSource = ILUTIL.aComKind제품별콤보
+            f.cb입력구분.SelectedIndex = 0
+            SetField(f, "aode", True)
+            f.cb입력구분.SelectedIndex = util.ASCAN(ILUTIL.aInWorkKind, 15)
+            Assert.Equal(1, f.InWorkKind)
+            Assert.Equal(0, f.cb입력구분.SelectedIndex)
+        Finally
+            f.Dispose()
+            ILUTIL.aComKind제품별콤보 = CType(saved(0), String()) : config.svFJEJO = CInt(saved(1))
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The add button opens the add routine of the list's kind: for cards the new card's editor,
     ''' cancelled here, which takes the new card out again.
     ''' </summary>
