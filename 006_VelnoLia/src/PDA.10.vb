@@ -359,6 +359,7 @@ Partial Public Class PDA
 	Private Sub bt복수공급자선택_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt복수공급자선택.Click
 		Dim ff As New frm복수공급자등록선택
 		ff.ShowDialog()
+		ff.Dispose()
 	End Sub
 
 	Private Sub btPDA정보_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPDA정보.Click

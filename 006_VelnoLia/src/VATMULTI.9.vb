@@ -263,6 +263,7 @@ Partial Public Class VATMULTI
         ' The supplier registration dialog is modal, so this form waits until it closes.
         Dim f20050902 As New frm복수공급자등록선택
         f20050902.ShowDialog()
+        f20050902.Dispose()
     End Sub
 
     Private Sub bt도움말_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt도움말.Click

@@ -19,6 +19,7 @@ Partial Public Class XVAT
     Private Sub bt공급자등록_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt공급자등록.Click
         Dim f공급자등록선택 As New frm복수공급자등록선택
         f공급자등록선택.ShowDialog()
+        f공급자등록선택.Dispose()
 
         복수공급자적용(FpS매출, "", True)
     End Sub

@@ -811,6 +811,7 @@ Module menuGO
                     Dim fm As New frm복수공급자등록선택
                     fm.Tag = cMenu
                     fm.ShowDialog()
+                    fm.Dispose()
                 Case "시간여행기능"
                     Dim n As Integer() = New Integer() {6, 44, 56, 57, 58}
                     If ASCAN(n, config.cfgFWORK) = -1 Then SIGN("목수기능을 사용할 수 없는 데모버젼입니다.", 2, "연장옵션 설정 안내") : Exit Sub
