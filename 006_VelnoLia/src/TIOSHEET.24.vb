@@ -120,7 +120,6 @@ Partial Public Class TIOSHEET
         Dim r, i, Sc, ec, sr As Integer
         Dim 현재행 As Integer = fpS.ActiveRow.Index
         Sc = -1
-        kind복사읽기 = InWorkKind
         ' Sc starts at -1 and counts rows selected in column 0, so -1 after the loop means nothing
         ' is selected.
         For r = 0 To fpS.RowCount - 1
@@ -153,6 +152,7 @@ Partial Public Class TIOSHEET
         End If
 
         ReDim ar(fpS.ColumnCount - 1)
+        kind복사읽기 = InWorkKind
         al복사읽기 = New ArrayList
         For r = sr To ec
             ' Only rows whose value in the looked-up column is greater than zero are copied.
