@@ -60,4 +60,26 @@ Public Class Open3Tests
         Assert.NotEqual("", line.Text)
     End Sub
 
+    ''' <summary>
+    ''' The account dialog as GitaSuper's account-inquiry button opens it: entering the masked inquiry password box
+    ''' selects its old text, so what the user types replaces it instead of adding to a password nobody can see.
+    ''' </summary>
+    <Fact>
+    Public Sub 계좌조회창의_조회암호칸은_들어갈때_글을_모두_고른다()
+        Using fm As New TeltaDexACC
+            Dim selected As Integer = -1
+            ProgramStart.AnswerDialog(fm, Keys.None, Sub()
+                                                         fm.tb계좌조회암호.Text = "abcd1234"
+                                                         fm.tb계좌조회아이디.Focus()
+                                                         Application.DoEvents()
+                                                         fm.tb계좌조회암호.Select(0, 0)
+                                                         fm.tb계좌조회암호.Focus()
+                                                         Application.DoEvents()
+                                                         selected = fm.tb계좌조회암호.SelectionLength
+                                                         fm.bt취소.PerformClick()
+                                                     End Sub)
+            Assert.Equal(8, selected)
+        End Using
+    End Sub
+
 End Class
