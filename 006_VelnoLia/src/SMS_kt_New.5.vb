@@ -239,12 +239,15 @@ Partial Public Class SMS_kt_New
                         FarPoint.Win.Spread.Model.SpreadSerializer.OpenXml(fp, fd.FileName)
                     Catch exme As Exception
                         MsgBox(exme.Message)
+                        Exit Sub
                     End Try
                 End If
+            Else
+                Exit Sub
             End If
 
-            ' The column count is reset to the spFIELD length so that pos lookups match, even
-            ' after a cancel. For example, an upper bound of 9 gives 10 columns.
+            ' The column count is reset to the spFIELD length so that pos lookups match, once a
+            ' file was chosen. For example, an upper bound of 9 gives 10 columns.
             fpS.ColumnCount = amge.spFIELD.GetUpperBound(0) + 1
             bt저장.BackColor = Color.Transparent : bt저장.ForeColor = Color.Black
 
