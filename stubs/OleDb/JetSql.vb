@@ -245,6 +245,9 @@ Namespace Global.System.Data.OleDb
                         If nx < 0 OrElse toks(nx).Kind <> "("c Then t = New Tok("w"c, "NOW()")
                     ElseIf Not jet AndAlso Word(t, "dbo") AndAlso i2 + 1 < toks.Count AndAlso toks(i2 + 1).Text = "." Then
                         i2 += 2 : Continue While
+                    ElseIf Word(t, "DISTINCTROW") Then
+                        ' Jet's DISTINCTROW (whole source rows): DISTINCT is the same for a query over one table.
+                        t = New Tok("w"c, "DISTINCT")
                     ElseIf Word(t, "SELECT") Then
                         ' SELECT [DISTINCT] TOP n -> ... LIMIT n at the end of this SELECT.
                         Dim k = NextTok(toks, i2 + 1)
