@@ -167,16 +167,11 @@ Partial Public Class GURDAY
         End If
         vRowArr.Sort()
 
-        ' There is one sheet row per key. The left 20 characters, trimmed, become the PUCUST cell,
-        ' and the right 7 characters give the quantity stored in vfilterpara at the same index, so
-        ' list position equals sheet row.
+        ' There is one sheet row per key, so list position equals sheet row. The left 20
+        ' characters, trimmed, become the PUCUST cell.
         fmMahieP.fpS.RowCount = vRowArr.Count
-        Dim vfilterpara As New ArrayList
         For S = 0 To vRowArr.Count - 1
-            vSeq1 = util.drVAL(util.drRIGHT(vRowArr(S), 7), True)
-
             fmMahieP.fpS.Cells(S, fmMahieP.pos("PUCUST", True)).Text = util.drLEFT(vRowArr(S), 20).TrimEnd()
-            vfilterpara.Add(vSeq1)
         Next
 
         '-----------------------------------------------Here to spread sheet 0
@@ -272,12 +267,11 @@ Partial Public Class GURDAY
             fmMahieP.fpS.Cells(S, (fmMahieP.pos("마진율(%)", True))).Text = TRG(CType(fmMahieP.fpS.Cells(S, (fmMahieP.pos("마진율(%)", True))).Value, Decimal), xxPICGUM, "N1")
         Next
 
-        ' If the sheet has no rows, the preview form is disposed, the connection is closed, and
-        ' the user is told there is nothing to show.
+        ' If the sheet has no rows, the preview form is disposed and the user is told there is
+        ' nothing to show.
         If fmMahieP.fpS.RowCount = 0 Then
             fmMahieP.Dispose()
 
-            conToSqlSvr.Close()
             Me.Cursor = Cursors.Arrow
             버튼상태(False)
             MsgBox("해당내역이 없습니다")
