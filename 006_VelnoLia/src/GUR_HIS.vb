@@ -838,7 +838,6 @@ Public Class GUR_HIS
         Dim i거래처코드 As Decimal
         Dim intM As Integer
         Dim i원본행 As Integer
-        Dim i입수부호 As Integer
         Dim i단가적용행 As Integer
         Dim intD As Integer
         Dim i분류행 As Integer
@@ -895,7 +894,7 @@ Public Class GUR_HIS
                         Case 99
                             코드분류(1, i분류행) = config.xKIND.본조
                         Case 98
-                            If MainUt.PANVAT(.Item("입고금액"), .Item("출고금액")) > 0 Then
+                            If MainUt.PANVAT(i입고금액, i출고금액) > 0 Then
                                 코드분류(1, i분류행) = config.xKIND.협이
                             Else
                                 코드분류(1, i분류행) = config.xKIND.협조
@@ -903,9 +902,8 @@ Public Class GUR_HIS
                         Case Else
                             코드분류(1, i분류행) = .Item("코드")
                     End Select
-                    ' The representative code is stored in i입수부호 and 코드분류(1) when a group is created, and
+                    ' The representative code is stored in 코드분류(1) when a group is created, and
                     ' the next step compares each row's code with its own group's 코드분류(1).
-                    i입수부호 = 코드분류(1, i분류행)
                     코드분류(2, i분류행) = intN
                     코드분류(6, i분류행) = util.NullToStr(.Item("적요"))
                     코드분류(8, i분류행) = 0
@@ -916,7 +914,7 @@ Public Class GUR_HIS
                 ' A matching code adds to the amount totals. Any other code appends ", name
                 ' amount" plus its 적요 to the summary text.
                 If .Item("코드") = 코드분류(1, i분류행) Then
-                    코드분류(8, i분류행) += MainUt.PANVAT(.Item("입고금액"), .Item("출고금액"))
+                    코드분류(8, i분류행) += MainUt.PANVAT(i입고금액, i출고금액)
                     코드분류(9, i분류행) += .Item("입고금액")
                 Else
                     코드분류(6, i분류행) = (util.TRIM(CStr(코드분류(6, i분류행))) & ", " & MainUt.KSTR2(CInt(.Item("코드")), 0) & " " & util.TRA(.Item("입고금액"), config.xxPICGUM, "", -1, -1).Trim()) + .Item("적요")
