@@ -689,7 +689,6 @@ Public Class GurHis2
         Dim ii As Integer
         Dim curchk As Boolean
         Dim iDV As Integer
-        Dim curS As Integer
         Dim curmax As Integer
 
         curchk = True
@@ -736,8 +735,6 @@ Public Class GurHis2
                         End If
                     Case Else : arrFPN(1, c행) = r주문.Item("주문구분")
                 End Select
-                ' curS keeps the code of the most recently created group.
-                curS = arrFPN(1, c행)
                 arrFPN(2, c행) = G '첫번째
                 arrFPN(6, c행) = r주문.Item("계정과목")
                 arrFPN(8, c행) = 0
