@@ -173,9 +173,6 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
 
                     Select Case tdz.Columns(i).DataType.ToString.ToUpper
                         Case "SYSTEM.INT16".ToUpper, "SYSTEM.INT32".ToUpper, "SYSTEM.INT64".ToUpper
-                            Dim int_new As Int64 = Convert.ToInt64(util.NullToNum(dr2(i)))
-
-                            Dim int_old As Int64 = Convert.ToInt64(util.NullToNum(tdx.Rows(0)(i)))
                             Dim st_new As String = dr2(i).ToString
                             Dim st_old As String = tdx.Rows(0)(i).ToString
 
