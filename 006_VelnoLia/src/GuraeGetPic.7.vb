@@ -165,8 +165,6 @@ Partial Public Class GuraeGetPic
                         ' as text. As a result, a decimal shown as "5.00" in one row and "5" in
                         ' the other is not logged as a change.
                         Case "SYSTEM.DECIMAL".ToUpper, "SYSTEM.INT32".ToUpper, "SYSTEM.DOUBLE".ToUpper
-                            Dim n As Double = Convert.ToDouble(util.NullToNum(r1(a)))
-                            Dim n0 As Double = Convert.ToDouble(util.NullToNum(tqd.Rows(0)(a)))
                             Dim s As String = r1(a).ToString
                             Dim s0 As String = tqd.Rows(0)(a).ToString
                             If util.NullToNum(r1(a)) <> util.NullToNum(tqd.Rows(0)(a)) Then
