@@ -183,16 +183,11 @@ Partial Public Class Tio전표찾기
             aozj.Parameters.Add("@PumPath", OleDbType.VarWChar, 255)
             aozj.Parameters.Add("@단위포장수", OleDbType.Integer)
 
-            ' Copy pass. A row marked 대표 or 사용중 stops the move at that row; such rows are
-            ' already refused in the validation pass before anything is written.
+            ' Copy pass. Rows marked 대표 or 사용중 are already refused in the validation pass,
+            ' before anything is written.
             For i = 0 To .fps.RowCount - 1
                 With .fps
                     If .Cells(i, 0).Value = True AndAlso .Rows(i).Visible Then
-                        a대표일자 = .Cells(i, apah.pos("대표", True, True)).Text
-                        If a대표일자 = "대표" Or a대표일자 = "사용중" Then
-                            MsgBox("대표일자는 이동시킬수 없어요")
-                            Exit Sub
-                        End If
                         junData = SUBS(.Cells(i, apah.pos("확정_대체분개", True, True)).Text, 3, 10000000)
                         junjunNo = CInt(drVAL(.Cells(i, apah.pos("확정_전표번호", True, True)).Text, True))
                         junType = CInt(drVAL(.Cells(i, apah.pos("확정_전표구분", True, True)).Text, True))
