@@ -249,7 +249,6 @@ Partial Public Class HABGE
                 fr선입선출.Dispose()
             Else
                 fr선입선출.Dispose()
-                vConn.Close()
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 Exit Sub
             End If

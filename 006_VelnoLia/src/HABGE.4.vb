@@ -153,7 +153,7 @@ Partial Public Class HABGE
                 dXX10 = ofrm.GIARR
                 ofrm.Dispose()
             Else
-                ofrm.Dispose() : cnn.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
+                ofrm.Dispose() : Me.Cursor = Cursors.Arrow : Exit Sub
             End If
         End If
         '처리

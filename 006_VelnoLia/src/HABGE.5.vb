@@ -136,7 +136,6 @@ Partial Public Class HABGE
                 ' Cancelling closes the connection and restores the cursor before leaving, so no
                 ' query runs.
                 frm.Dispose()
-                cnn.Close()
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
@@ -149,7 +148,6 @@ Partial Public Class HABGE
                     frm.Dispose()
                 Else
                     frm.Dispose()
-                    cnn.Close()
                     Me.Cursor = Cursors.Arrow
                     Exit Sub
                 End If

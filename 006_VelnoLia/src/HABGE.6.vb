@@ -198,7 +198,7 @@ Partial Public Class HABGE
         Cursor = Cursors.WaitCursor
 
         ' This one connection is shared by the costing dialogs and by every command run through
-        ' vrv. It is closed on each cancel path and at 344.
+        ' vrv. The Finally at the end closes it, on the cancel paths too.
         C = New System.Data.OleDb.OleDbConnection(config.ConnStr)
         Try
         C.Open()
@@ -214,7 +214,6 @@ Partial Public Class HABGE
                 f선입선출.Dispose()
             Else
                 f선입선출.Dispose()
-                C.Close()
                 Cursor = Cursors.Arrow
                 vsn.Dispose()
                 Exit Sub
@@ -229,7 +228,6 @@ Partial Public Class HABGE
                     f선입선출.Dispose()
                 Else
                     f선입선출.Dispose()
-                    C.Close()
                     Cursor = Cursors.Arrow
                     vsn.Dispose()
                     Exit Sub
