@@ -69,7 +69,6 @@ Partial Public Class ILEST
         End If
         If Me.tb기타1.Text = "" Then Me.tb기타1.Text = p기타1
         If Me.tb기타2.Text = "" Then Me.tb기타2.Text = p기타2
-        mRd.Close() : mCon.Close()
         End Using
         End Using
     End Sub
