@@ -160,7 +160,7 @@ Partial Public Class Tio전표찾기
         ' insert's column list. For example, the parameter named IWCODE, which holds JOCODE2,
         ' fills column IWCODE2.
         Dim TS As New TIOSHEET
-        Dim junyo, drJJJ As String
+        Dim drJJJ As String
         Dim j, ilNO, ino, junNo As Integer
         Dim oBigo2 As New IL91_BIGO2
         cmdIL = ParamConn.CreateCommand()
@@ -183,21 +183,10 @@ Partial Public Class Tio전표찾기
         cmdIL.Parameters.Add("IWBIGO2", OleDbType.VarWChar, 255)
         cmdIL.Parameters.Add("IWUPDATENAME", OleDbType.Integer)
 
-        ' This is the write pass. The account and 마감 checks also run in the validation pass above,
-        ' so no row is moved when any selected row would be rejected.
+        ' This is the write pass. The account and 마감 checks run in the validation pass above, so
+        ' no row is moved when any selected row would be rejected.
         For i = 0 To fps.RowCount - 1
             If (fps.Cells(i, 0).Value = True) AndAlso fps.Rows(i).Visible = True Then
-                junyo = fps.Cells(i, fpsCols.pos("계정", True, True)).Text
-                If junyo = "受信" Or junyo = "貸金" Then
-                    Cursor = Cursors.Arrow
-                    MsgBox("마감 후에는 추가할 수 없는 계정입니다.", MsgBoxStyle.OkOnly, Nothing)
-                    Return
-                End If
-                If fps.Cells(i, fpsCols.pos("마감", True, True)).Value = True Then
-                    MsgBox("마감된 전표를 선택하셨습니다.마감이 선택된 전표는 이동이 불가능 합니다." & vbCrLf & "업데이트 하세요.", MsgBoxStyle.OkOnly, Nothing)
-                    Cursor = Cursors.Arrow
-                    Return
-                End If
                 mIlja = SUBS(fps.Cells(i, fpsCols.pos("전표번호", True, True)).Text, 3, 10000000)
                 ino = CInt(drVAL(fps.Cells(i, fpsCols.pos("군번", True, True)).Text, True))
                 junNo = CInt(drVAL(fps.Cells(i, fpsCols.pos("전표번호", True, True)).Text, True))
