@@ -1084,7 +1084,6 @@ Public Class ITEM_HIS
                         Case Else
                             _ary(1, _index) = .Item("KIND")
                     End Select
-                    _kindGroup = CInt(_ary(1, _index))
 
                     _ary(2, _index) = _Rindex
                     _ary(6, _index) = .Item("출하전화")
