@@ -60,8 +60,6 @@ Public Class ITEMGT3
         cb대분류.DataSource = a대분류명
         cb대분류.SelectedIndex = 0
 
-        cb대분류_SelectedIndexChanged(sender, e)
-
 
         cb검색.DataSource = aFITEMCODE
         cb검색.SelectedIndex = cfgFITEMCODE - 1
