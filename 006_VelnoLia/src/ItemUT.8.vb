@@ -110,8 +110,8 @@ Partial Module ItemUT
     Dim DT As New DataTable
     aDap.Fill(DT)
     If DT.Rows.Count > 0 Then
-      itemsubValue(0) = CType(NullToNum(DT.Rows(0)("적립율")), Decimal)
-      itemsubValue(1) = CType(NullToNum(DT.Rows(0)("할인율")), Decimal)
+      itemsubValue(0) = NullToNum(DT.Rows(0)("적립율"))
+      itemsubValue(1) = NullToNum(DT.Rows(0)("할인율"))
     End If
 
     Return itemsubValue
