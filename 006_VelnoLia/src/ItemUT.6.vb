@@ -63,9 +63,7 @@ Module ItemUT
 				' repeat calls for that code give the not-found result without querying.
 				ReDim aItemNowInfo(-1)
 			End If
-			reader.Close()
 			End Using
-			conn.Close()
 			End Using
 			xItem최근읽은코드 = nItemCode
 		End If
