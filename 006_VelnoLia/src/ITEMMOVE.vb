@@ -545,8 +545,7 @@ Public Class ITEMMOVE
             cmd = Conn.CreateCommand
             cmd.CommandText = "Select Sum(총수량) From 도서재고 WHERE 코드=" & CStr(도서코드)
 
-            Dim 합계 As Object = cmd.ExecuteScalar
-            If 합계 IsNot Nothing AndAlso Not IsDBNull(합계) Then 총수량 = 총수량 + 합계
+            총수량 = 총수량 + util.NullToNum(cmd.ExecuteScalar)
 
         End While
 
