@@ -116,8 +116,8 @@ Partial Public Class ITEMWON
         adpt.SelectCommand.Parameters.AddWithValue("@JEPCODE", If(sJEPCODE, ""))
         dt = New DataTable
         adpt.Fill(dt)
-        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0).Item("cntINOUT")) Then
-            zbk = CDec(dt.Rows(0).Item("cntINOUT"))
+        If dt.Rows.Count > 0 Then
+            zbk = util.NullToNum(dt.Rows(0).Item("cntINOUT"))
         End If
 
         ' Clears zbl again so the IOWON sums below start from zero.
