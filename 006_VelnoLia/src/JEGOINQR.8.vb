@@ -108,7 +108,6 @@ Partial Public Class JEGOINQR
 
                     End If
                 Next
-                cn.Close()
 
 
             Catch ex As Exception
