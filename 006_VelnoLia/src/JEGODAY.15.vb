@@ -126,7 +126,6 @@ Partial Public Class JEGODAY
                 aboh = New CSUNIB(cn, ablo, ablp)
                 If aboh.is오류발생 Then
                     Cursor = Cursors.Arrow
-                    cn.Close()
                     작업모드설정(False)
                     Exit Sub
                 End If
@@ -151,7 +150,6 @@ Partial Public Class JEGODAY
             If cnt = 0 Then
                 Cursor = Cursors.Arrow
                 MsgBox(CStr(11134 + 3308))
-                cn.Close()
                 작업모드설정(False)
                 Exit Sub
             End If
@@ -174,7 +172,6 @@ Partial Public Class JEGODAY
             Catch ex As Exception
                 Cursor = Cursors.Arrow
                 MsgBox(CStr(17378 + 954))
-                cn.Close()
                 작업모드설정(False)
                 Exit Sub
             End Try
