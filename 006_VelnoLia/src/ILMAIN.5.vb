@@ -137,7 +137,7 @@ Partial Public Class ILMAIN
                 ' InWork still holds the previous mode here, because it is reassigned only further
                 ' down, so StrASCAN(wmi, InWork) finds the old index.
                 wmk = True : cb입력구분.SelectedIndex = StrASCAN(wmi, InWork) : wmk = False '전표내용 콘트롤이 클리어되기전에 콤보박스 인텍스를 복구시킨다
-                woh(True, True) : conn.Close() : Exit Sub
+                woh(True, True) : Exit Sub
             End If
             wng()
         End If
@@ -161,7 +161,7 @@ Partial Public Class ILMAIN
         ' enabled before returning, which skips the carry-over below.
         If wlx Then
             wlx = False : bt상호.Enabled = False : lb거래처.Visible = True : tb거래처.Visible = False
-            wpo(conn, "") : wnj(conn, True) : conn.Close() : Exit Sub
+            wpo(conn, "") : wnj(conn, True) : Exit Sub
         End If
 
         ' wlu is False only on the first selection made during load.
