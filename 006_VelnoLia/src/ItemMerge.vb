@@ -710,8 +710,6 @@ Public Class ItemMerge
                                         If Not util.EmailAddressCheck(EMAILSTR, False) Then
                                             util.SIGN("이메일주소 오류 확인요망 : " & idxR + 1, -1, EMAILSTR, True, False, True)
                                             EMAILCHECK = True
-                                            CONN.Close()
-                                            Me.Cursor = Cursors.Arrow
                                             Exit Sub
                                         End If
                                     End If
@@ -1039,8 +1037,6 @@ Public Class ItemMerge
                 Catch ex As Exception
 
                     MsgBox(ex.Message & vbCrLf & "아이템 변환에 실패하였습니다.")
-                    CONN.Close()
-                    Me.Cursor = Cursors.Arrow
                     Exit Sub
                 End Try
             Else
@@ -1277,7 +1273,6 @@ Public Class ItemMerge
         ' cnt is the number of rows written, after rows with unknown overwrite codes were
         ' subtracted.
         MsgBox(cnt & "건 " & WORK & " 완료 !")
-        Me.Cursor = Cursors.Arrow
         Finally
             CONN.Close()
             Me.Cursor = Cursors.Arrow
