@@ -636,7 +636,6 @@ Public Class IWOLJEGO
 
             Else
                 F버튼(False)
-                Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
 
