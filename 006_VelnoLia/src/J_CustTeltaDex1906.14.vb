@@ -130,15 +130,9 @@ Partial Public Class J_CustTeltaDex1906
                 fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True)).BackColor = aarg
                 fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True)).Locked = True
 
-                ' 바코드2 is locked just above. If it is locked, the cursor skips to 자동입력여부;
-                ' otherwise it lands on 바코드2.
-                If fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True)).Locked = True Then
-                    fpS.SetActiveCell(CInt(ㅁㄴㅇㄹ), aapd.pos("자동입력여부", True, True))
-                    fpS.AddSelection(CInt(ㅁㄴㅇㄹ), aapd.pos("자동입력여부", True, True), 1, 1)
-                Else
-                    fpS.SetActiveCell(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True))
-                    fpS.AddSelection(CInt(ㅁㄴㅇㄹ), aapd.pos("바코드2", True, True), 1, 1)
-                End If
+                ' 바코드2 is locked just above, so the cursor skips to 자동입력여부.
+                fpS.SetActiveCell(CInt(ㅁㄴㅇㄹ), aapd.pos("자동입력여부", True, True))
+                fpS.AddSelection(CInt(ㅁㄴㅇㄹ), aapd.pos("자동입력여부", True, True), 1, 1)
 
             Else
                 fpS.SetActiveCell(CInt(ㅁㄴㅇㄹ), aapd.pos("수량2", True, True))
