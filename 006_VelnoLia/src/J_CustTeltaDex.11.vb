@@ -183,12 +183,6 @@ Partial Public Class J_CustTeltaDex
             File.Copy(str_전산Path & intA, str_전산Path & "BakForDown\" & intA, True)
         End If
 
-        If Not (File.Exists(path_통장등록)) Then
-            MsgBox("프로그램이 없습니다.", MsgBoxStyle.Critical, "확인필요")
-
-            Exit Sub
-        End If
-
         '업데이트 끝-------------------------------
 
         Dim ConnStr암호화 As String = config.ConnStr & "&파이썬2=" & str_통장내역사업자번호Autokey.ToString & "&xID=" & config.xID
