@@ -180,12 +180,8 @@ Partial Public Class J_LandefenCard1906
                 fpS.RowCount = 0
 
                 Dim colIndex As Integer
-                Dim rowIndex As Integer
                 For colIndex = 0 To INTCT9
                     fpS.Columns(colIndex).BackColor = System.Drawing.ColorTranslator.FromHtml("#ffeed5")
-                    For rowIndex = 0 To fpS.RowCount - 1
-                        fpS.Cells(rowIndex, colIndex).BackColor = System.Drawing.ColorTranslator.FromHtml("#ffeed5")
-                    Next rowIndex
                 Next colIndex
 
 
