@@ -175,7 +175,7 @@ Partial Public Class J_CustTeltaDex1906
                             End Try
                             ' ItemArr is filled from the result on every return, including when
                             ' the check below leaves the grid untouched.
-                            ItemArr(0) = ITC2(0).ToString : ItemArr(1) = ITC2(1).ToString : ItemArr(2) = ITC2(2).ToString : config.cfgFITEMCODE = fgcode
+                            ItemArr(0) = ITC2(0).ToString : ItemArr(1) = ITC2(1).ToString : ItemArr(2) = ITC2(2).ToString
                             If ITC2(0).ToString <> StringPool.Get(2261050) Then
                                 fpS.Cells(dixx, rC1).Text = ITC2(0).ToString : fpS.Cells(dixx, rC2).Text = ITC2(1).ToString
                                 If Convert.ToInt32(aaou(1)) = 1 Then
