@@ -31,7 +31,6 @@ Module J_config
             cmd.Parameters.AddWithValue("@errmsg", errmsg)
             cmd.Parameters.AddWithValue("@autokey", 사업자번호Autokey)
             cmd.ExecuteNonQuery()
-            cn.Close()
         ElseIf status = 0 Then
             cmd.CommandText = "insert into T_02수집History (대표사업자번호, kind, mdate, mID, msuMDate, msuMID,showYN,logTime,col2, T_01사업자번호Autokey) " + _
             " VALUES(?, ?,'', ?, ?, ?,'y', ?, ?, ?)"
@@ -44,7 +43,6 @@ Module J_config
             cmd.Parameters.AddWithValue("@errmsg", errmsg)
             cmd.Parameters.AddWithValue("@autokey", 사업자번호Autokey)
             cmd.ExecuteNonQuery()
-            cn.Close()
         End If
         Finally
             cn.Close()
