@@ -928,8 +928,6 @@ JIGWON점검:
                 Return False
             End If
 
-            conn.Close()
-
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
