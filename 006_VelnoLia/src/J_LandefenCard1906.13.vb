@@ -73,9 +73,11 @@ Partial Public Class J_LandefenCard1906
                 sqlParams.Add(sumKind)
         End Select
 
+        Dim is상세 As Boolean = (sumKind <> "일자별합계" AndAlso sumKind <> "거래처별합계")
+
         ' Seven placeholders are added after any sumKind ones, so the bound values follow the text
         ' order.
-        If mysearch <> "" AndAlso sumKind <> "일자별합계" AndAlso sumKind <> "거래처별합계" Then
+        If mysearch <> "" AndAlso is상세 Then
             strSQL = strSQL & " AND (거래처명 LIKE ? " & _
                                         " OR B.순상호 LIKE ? " & _
                                         " OR A.순상호 LIKE ? " & _
@@ -100,7 +102,7 @@ Partial Public Class J_LandefenCard1906
             Case 0
 
             Case 1
-                If sumKind <> "일자별합계" AndAlso sumKind <> "거래처별합계" Then strSQL = strSQL + " AND a.금액 <> 0 "
+                If is상세 Then strSQL = strSQL + " AND a.금액 <> 0 "
 
             Case Else
 
