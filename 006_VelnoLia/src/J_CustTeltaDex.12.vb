@@ -182,7 +182,6 @@ Partial Public Class J_CustTeltaDex
             Next
             Finally
                 If aaco IsNot Nothing Then aaco.Dispose()
-                연결객체.Close()
                 연결객체.Dispose()
             End Try
             For i = 0 To fpS.RowCount - 1

@@ -182,7 +182,6 @@ Partial Public Class J_CustTeltaDex
                 za_display(1) = (GuraeReadFast(conn, "거래처", dc1, False, False)).ToString
                 za_display(2) = (GuraeReadFast(conn, "구분", dc1, False, False)).ToString
                 za_display(3) = (GuraeReadFast(conn, "거래처코드", dc1, False, False)).ToString
-                conn.Close()
                 End Using
 
                 tb거래처.Text = za_display(1)

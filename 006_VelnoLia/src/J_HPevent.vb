@@ -504,7 +504,6 @@ Public Class J_HPevent
                     ' the Catch.
                     cmds.Parameters.AddWithValue("@ID", CLng(fpS.Cells(row, fp회사.pos("ID", True, True)).Text))
                     cmds.ExecuteNonQuery()
-                    conn.Close()
                     End Using
                     cnt삭제 = cnt삭제 + 1
                 Catch ex As Exception
@@ -569,7 +568,6 @@ Public Class J_HPevent
             cmds.Parameters.AddWithValue("@비고저장날짜", 비고저장날짜)
             cmds.Parameters.AddWithValue("@ID", CLng(fpS.Cells(ActiveRow, fp회사.pos("ID", True, True)).Text))
             cmds.ExecuteNonQuery()
-            conn.Close()
             End Using
 
             ' The grid cells are updated only after ExecuteNonQuery succeeds. This keeps the grid
