@@ -139,9 +139,7 @@ Public Class ListSPR : Inherits PrintDocument
             Call PageUserDraw(kk)
             ' Must follow PageUserDraw: User_Draw picks its layout from nTax, which PageUserDraw
             ' sets from the current row.
-            Dim s과세구분 As String = shtTop.Cells(12, 17).Text
             Call User_Draw()
-            If nTax = 0 Then shtTop.Cells(12, 17).Text = s과세구분 : shtBottom.Cells(12, 17).Text = s과세구분
             ' Renders page 1 of sheet 0 of each spread into its rectangle; both rectangles share
             ' width W and height H.
             sprTop.OwnerPrintDraw(e.Graphics, rect, 0, 1)
@@ -346,7 +344,6 @@ Public Class ListSPR : Inherits PrintDocument
             shtBottom.Cells(11, 17).Text = " 세 액"
 
             shtTop.Cells(12, 17).Border = Red
-            shtTop.Cells(12, 17).Text = ""
             shtTop.Cells(12, 17).ForeColor = Color.Black
             shtTop.Cells(12, 17).ColumnSpan = 15
             ' The tax-type cell spans 15 columns and 2 rows here, covering the area where a tax
@@ -355,7 +352,7 @@ Public Class ListSPR : Inherits PrintDocument
             shtTop.Cells(12, 17).Locked = False
 
             shtBottom.Cells(12, 17).Border = blue
-            shtBottom.Cells(12, 17).Text = ""
+            shtBottom.Cells(12, 17).Text = shtTop.Cells(12, 17).Text
             shtBottom.Cells(12, 17).ForeColor = Color.Black
             shtBottom.Cells(12, 17).ColumnSpan = 15
             shtBottom.Cells(12, 17).RowSpan = 2
