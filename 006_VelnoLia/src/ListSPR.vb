@@ -123,7 +123,7 @@ Public Class ListSPR : Inherits PrintDocument
 
 
         ' Pages before PageStart are skipped by the counter above.
-        If Config.Page >= Config.PageStart And Config.Page <= Config.PageEnd Then
+        If Config.Page <= Config.PageEnd Then
             ' DirectionVertical turns the two labels on their side in the left margin, one beside
             ' each copy.
             Dim sf As New StringFormat(StringFormatFlags.DirectionVertical)
