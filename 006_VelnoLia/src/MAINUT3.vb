@@ -780,7 +780,6 @@ Module MAINUT3
         Dim bls전표불러옴 As Boolean
         Dim j, k As Integer
         Dim n2, n3 As Decimal
-        Dim lngRow As Integer
         Dim itemSearch, dbSkip As String, Son As Decimal
         Dim msql As String = ""
         ' The codes become a comma list; {12, 7} gives "12,7,". drLEFT then drops the trailing
@@ -853,24 +852,12 @@ Module MAINUT3
         End If
         For j = 0 To aItemCode.Length - 1
             k = aItemCode(j)
-            If config.XDB = "ACCESS" Then
-                ' The Access path filters the view to one item code and takes the first row left.
-                dt.DefaultView.RowFilter = "Item_Code =" + CStr(k)
-                If dt.DefaultView.Count = 0 Then
-                    a최종매출단가(j) = "데이타없음"
-                Else
-                    a최종매출단가(j) = util.TRA(dt.DefaultView.Item(0).Item("Item_Price"), config.xxPICPR, "", -1, -1)
-                End If
+            ' Filters the view to one item code and takes the first row left.
+            dt.DefaultView.RowFilter = "Item_Code =" + CStr(k)
+            If dt.DefaultView.Count = 0 Then
+                a최종매출단가(j) = "데이타없음"
             Else
-                ' Other databases filter the view to the item code and take its first row, where
-                ' -1 means no row was found.
-                dt.DefaultView.RowFilter = "Item_Code =" + CStr(k)
-                lngRow = IIf(dt.DefaultView.Count = 0, -1, 0)
-                If lngRow = -1 Then
-                    a최종매출단가(j) = "데이타없음"
-                Else
-                    a최종매출단가(j) = util.TRA(dt.DefaultView.Item(lngRow).Item("Item_Price"), config.xxPICPR, "", -1, -1)
-                End If
+                a최종매출단가(j) = util.TRA(dt.DefaultView.Item(0).Item("Item_Price"), config.xxPICPR, "", -1, -1)
             End If
 
         Next
