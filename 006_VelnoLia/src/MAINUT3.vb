@@ -30,7 +30,6 @@ Module MAINUT3
                 c우편번호.Text = frm.c우편번호
                 c주소.Text = frm.c주소
             End If
-            frm.Dispose()
         Else
             ' F검색 searches the current address first. When it returns False, no dialog appears and
             ' both boxes keep their text.
@@ -41,8 +40,8 @@ Module MAINUT3
                     c주소.Text = frm.c주소
                 End If
             End If
-            frm.Dispose()
         End If
+        frm.Dispose()
     End Sub
     ''' <summary>
     ''' G_EDIT returns a three-slot String array (code, name, management code) typed as Object. Slot
