@@ -360,10 +360,6 @@ Partial Public Class POSconfig
             SetInfo.UseJijomInfo = False
         End If
 
-        ' This assignment runs last, so the stored UseJijomInfo equals the checkbox only under
-        ' the 지점형 sales type.
-        SetInfo.UseJijomInfo = rbJijom.Checked AndAlso cbUseJijomInfo.Checked
-
         If rbScr1024x768.Checked Then
             SetInfo.ScrResolution = eScrResolution.scr1024x768
         ElseIf rbscr1280x1024.Checked Then
