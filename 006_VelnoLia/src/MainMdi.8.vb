@@ -27,7 +27,6 @@ Partial Public Class MainMdi
         Do While pbx날씨.Controls.Count > 0
             pbx날씨.Controls(0).Dispose()
         Loop
-        pbx날씨.Controls.Clear()
         lbl오늘 = New Label
         lbl내일 = New Label
         is휴일 = False
