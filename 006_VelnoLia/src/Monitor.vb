@@ -8,7 +8,6 @@ Imports System.Runtime.InteropServices
 Public Class Monitor
 
     Public Shared Sub Disable()
-        Dim intReturn As IntPtr
         ' PostMessage queues the message and returns at once, so Disable does not wait for the
         ' receiving windows.
         PostMessage(New IntPtr(&HFFFF), &H112, &HF170, New IntPtr(2))
@@ -20,10 +19,6 @@ Public Class Monitor
     Public Sub New()
         MyBase.New()
     End Sub
-
-    <DllImport("user32.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
-    Private Shared Function SendMessage(ByVal p0 As System.IntPtr, ByVal p1 As UInt32, ByVal p2 As System.IntPtr, ByVal p3 As System.IntPtr) As System.IntPtr
-    End Function
 
     <DllImport("user32.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
     Private Shared Function PostMessage(ByVal p0 As System.IntPtr, ByVal p1 As UInt32, ByVal p2 As System.IntPtr, ByVal p3 As System.IntPtr) As Boolean
