@@ -91,11 +91,11 @@ Partial Module MainUt
         daTemp = New OleDbDataAdapter(sqlUp, connUpdate)
         dtTemp(0) = New DataTable
         daTemp.FillSchema(dtTemp(0), SchemaType.Source)
-        Dim TRAN1 As OleDbTransaction = connUpdate.BeginTransaction()
-        cmd.Transaction = TRAN1
         ' The first table alone decides. An error on any table rolls back the whole batch, and the
         ' connection is reopened in either case.
         If dtTemp(0).Columns.IndexOf("지난년월") > -1 Then
+            Dim TRAN1 As OleDbTransaction = connUpdate.BeginTransaction()
+            cmd.Transaction = TRAN1
             Try
                 For i = 0 To ArrList.Count - 1
                     TableName = ArrList(i)
@@ -110,8 +110,6 @@ Partial Module MainUt
                 connUpdate.Close()
             End Try
             connUpdate.Open()
-        Else
-            TRAN1.Rollback()
         End If
 
 
