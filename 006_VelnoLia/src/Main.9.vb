@@ -730,11 +730,10 @@ Partial Public Class Main
 
                             Dim row As DataRowView = x일정관리.DefaultView(i)
                             date_Search = SUBS(row(Protect.Str(2737222)), 1, 10)
+                            timeCode = SUBS(row(Protect.Str(2737236)), 12, 5)
 
                             '< 당일일정 스케줄출력 >-----------------------------------------------------
                             If date_Search = DTOC4(Now, False) Then
-
-                                timeCode = SUBS(row(Protect.Str(2737236)), 12, 5)
 
                                 If timeCode = Protect.Str(2737250) And F특수업종(38) = 0 Then
                                     timeCode = Protect.Str(2737264)
@@ -743,8 +742,6 @@ Partial Public Class Main
                                 스케줄출력 = 스케줄출력 & timeCode & Protect.Str(2737276) & row(Protect.Str(2737282)) & Protect.Str(2737294)
 
                             Else '< 차기타임 스케줄출력 >--------------------------------------------------------
-
-                                timeCode = SUBS(row(Protect.Str(2737236)), 12, 5)
 
                                 스케줄출력_D1 = 스케줄출력_D1 & timeCode & Protect.Str(2737302) & row(Protect.Str(2737308)) & Protect.Str(2737320)
 
