@@ -142,7 +142,6 @@ Partial Public Class Main
                         conn1.Open()
 
                         F작업로그기록(conn1, "로그아웃", "로그아웃처리", False, "", 0)
-                        conn1.Close()
                     End Using
 
                     F정상종료플래그(True)
@@ -247,7 +246,6 @@ Partial Public Class Main
                         Else
                             KeyCommand("-", "")
                         End If
-                        conn.Close()
                         End Using
                     Catch ex As Exception
                         F에러리포트("종료시 허용사용자수 하나 줄임 실패." & ex.Message, Application.StartupPath, False)
