@@ -47,18 +47,18 @@ Public Class LogInPc
         Me.lstItem.Columns(2).Locked = False
         Me.lstItem.Columns(3).Locked = True
         Me.lstItem.Columns(4).Locked = False
-        Me.lstItem.Columns(5, 7).Visible = False
 
         Me.lstItem.Columns(1, lstItem.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         lstItem.Rows.Default.Resizable = False
         Me.FpItem.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
 
         Dim i As Integer
-        ' Runs after the Visible = False step above; columns 5 to 7 stay hidden, and the other
-        ' columns from 1 on are shown and sortable from their header.
+        ' Columns 5 to 7 are hidden, and the other columns from 1 on are shown and sortable from
+        ' their header.
         For i = 1 To lstItem.ColumnCount - 1
-            Me.lstItem.SetColumnVisible(i, i < 5 Or i > 7)
-            lstItem.Columns(i).AllowAutoSort = (i < 5 Or i > 7)
+            Dim is표시 As Boolean = i < 5 Or i > 7
+            Me.lstItem.SetColumnVisible(i, is표시)
+            lstItem.Columns(i).AllowAutoSort = is표시
         Next
         F읽기()
     End Sub
