@@ -450,8 +450,9 @@ Public Class PARTEDIT
                 End If
             Next
 
+        Else
+            Conn.Close()
         End If
-        Conn.Close()
 
         lb대분류부분.Text = "대분류코드(" & lst대분류부분.Items.Count & "건)"
         lb품목부분.Text = "품목코드(" & lst품목부분.Items.Count & "건)"
