@@ -273,9 +273,7 @@ Partial Public Class PDA
             sqlCondi = drLEFT(sqlCondi, sqlCondi.Length - 1)
             sqlCondi = "ID IN (" + sqlCondi + ")"
 
-            ' Sorting puts the earliest and latest voucher dates at the ends of ijc, which then
-            ' set the ledger's date range.
-            ijc.Sort()
+            ' ijc was sorted above, so its ends give the ledger's date range.
             MsgBox(ijc(0) & "~" & ijc(ijc.Count - 1))
 
             ' The ledger form prints all accounts without daily totals, filtered by the external
