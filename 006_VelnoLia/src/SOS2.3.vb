@@ -24,14 +24,11 @@ Partial Module SOS2
             dbport.Close()
         End Try
         If Rev = 700 Then
-            dbport.Close()
             Return True
         ElseIf Rev = 400 Then
-            dbport.Close()
             MsgBox("샘플상사 공영차고지가 시스템 시작 됐습니다. 계정과목 확대 버젼 불가", MsgBoxStyle.Information, "버젼 불일치")
             Return False
         Else
-            dbport.Close()
             MsgBox("버젼 확인 불가", MsgBoxStyle.Critical)
             Return False
         End If
