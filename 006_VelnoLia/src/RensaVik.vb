@@ -555,13 +555,9 @@ Public Class RensaVik
                 drs = dt지점판매.DefaultView.Item(II)
                 cmd한국본사.Parameters("@일자").Value = CTOD(drs.Item("일자"))
                 cmd한국본사.Parameters("@거래처코드").Value = 거래처코드
-                ' The branch query has no 업소코드, so 지외 rows are keyed by 상품코드 as in the first loop,
+                ' The branch query has no 업소코드, so rows are keyed by 상품코드 as in the first loop,
                 ' the same code the price lookup below uses.
-                If drs.Item("입출고구분") = xKIND.지외 Then
-                    cmd한국본사.Parameters("@업소코드").Value = drs.Item("상품코드")
-                Else
-                    cmd한국본사.Parameters("@업소코드").Value = drs.Item("상품코드")
-                End If
+                cmd한국본사.Parameters("@업소코드").Value = drs.Item("상품코드")
                 cmd한국본사.Parameters("@사업장코드").Value = drs.Item("사업장코드")
                 ' All numeric parameters are zeroed per row so one branch of the If cannot leak
                 ' values into the next row.
