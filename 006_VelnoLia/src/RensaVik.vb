@@ -90,7 +90,6 @@ Public Class RensaVik
     Dim 주문순번 As Integer
     Dim 매입구분 As Integer
     Dim 수량 As Decimal
-    Dim 일괄건수 As Decimal
     Dim 판매단가 As Decimal
     Dim 매입단가 As Decimal
 
