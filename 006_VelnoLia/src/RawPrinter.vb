@@ -18,12 +18,8 @@ Module RawPrinter
     End Property
 
     Sub Print_Start()
-        Try
-            ' Opens RAW_DIR for appending, using code page 949 encoding; any failure is passed to the caller.
-            sw = New IO.StreamWriter(RAW_DIR, True, System.Text.Encoding.GetEncoding(949))
-        Catch ex As Exception
-            Throw
-        End Try
+        ' Opens RAW_DIR for appending, using code page 949 encoding; any failure is passed to the caller.
+        sw = New IO.StreamWriter(RAW_DIR, True, System.Text.Encoding.GetEncoding(949))
     End Sub
 
     Sub Print_End()
