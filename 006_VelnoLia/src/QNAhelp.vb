@@ -125,17 +125,11 @@ Public Class QNAhelp
     End Sub
 
     Private Sub ctm이전_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm이전.Click
-        Try
-            web.GoBack()
-        Catch ex As Exception
-        End Try
+        bt이전_Click(sender, e)
     End Sub
 
     Private Sub ctm다음_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm다음.Click
-        Try
-            web.GoForward()
-        Catch ex As Exception
-        End Try
+        bt다음_Click(sender, e)
     End Sub
 
     Private Sub ctm홈_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm홈.Click
