@@ -413,7 +413,6 @@ Partial Public Class SMS_kt
 
                 n송신결과 = F송신(Connection, tb휴대폰번호.Text, tb수신처메모.Text, tb비고사항메모.Text, "", "", "")
             Finally
-                Connection.Close()
                 Connection.Dispose()
             End Try
 
