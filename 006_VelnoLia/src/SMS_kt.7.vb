@@ -260,7 +260,6 @@ Partial Public Class SMS_kt
         lrow = lstitem.ActiveRowIndex
         MyDblTag = CInt(drVAL(lstitem.Cells(lrow, 4).Text, True))
         If MyDblTag = 0 Then Exit Sub
-        Dim Name As String = sender.Name.ToString
         ' The sender chooses the sheet kind: 8 or 6.
         If sender Is bt주문서입력 Then a = 8 Else If sender Is bt견적입력 Then a = 6
         ' An open entry form found by this title is reused; otherwise a new TIOSHEET is built for
