@@ -106,7 +106,6 @@ Partial Public Class SMS_kt_New
         ccn = New OleDbConnection(ConnStr)
         ccn.Open()
         ctb = New DataTable
-        Dim eqExpn As String = ""
 
         '*Station에서 발신된 전화번호는 [지역번호+순화번호]다.
         If XDB = "CTM_2020" Then
@@ -133,7 +132,7 @@ Partial Public Class SMS_kt_New
                                  "' or 유선전2='" & SqlText(c순화번호2) & _
                                  "' or 유선전3='" & SqlText(c순화번호2) & _
                                  "' or 팩스번호='" & SqlText(c순화번호2) & _
-                                 "')" & eqExpn
+                                 "')"
 
             ccda = New OleDbDataAdapter(dSQL, ccn)
             Try
@@ -150,7 +149,7 @@ Partial Public Class SMS_kt_New
                                       "' or 유선전2='" & SqlText(삭지역번호2) & _
                                       "' or 유선전3='" & SqlText(삭지역번호2) & _
                                       "' or 팩스번호='" & SqlText(삭지역번호2) & _
-                                      "')" & eqExpn
+                                      "')"
 
                 ccda = New OleDbDataAdapter(dSQL2, ccn)
                 Try
@@ -180,14 +179,14 @@ Partial Public Class SMS_kt_New
                       "') Union ALL select KEY ID, '±4' 구분, 상호, 팩스번호, Replace(팩스번호,'-','') 발신전화 from 상호 where (Replace(팩스번호,'-','')='" & SqlText(c순화번호) & _
                       "' or 팩스번호='" & SqlText(c순화번호) & _
                       "' or 팩스번호='" & SqlText(c집전화) & _
-                      "')" & eqExpn
+                      "')"
             Else
                 ' Otherwise only c집전화 is compared, against all four columns at once.
                 sql = "select KEY ID, '±1' 구분, 상호, 유선전1, Replace(유선전1,'-','') 발신전화 from 상호 where (유선전1='" & SqlText(c집전화) & _
                       "' or 유선전2='" & SqlText(c집전화) & _
                       "' or 유선전3='" & SqlText(c집전화) & _
                       "' or 팩스번호='" & SqlText(c집전화) & _
-                      "')" & eqExpn
+                      "')"
             End If
             ccda = New OleDbDataAdapter(sql, ccn)
             Try
