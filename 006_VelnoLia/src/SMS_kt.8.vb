@@ -300,17 +300,10 @@ Partial Public Class SMS_kt
         Try
             AddUserMsg("Waiting for a SOCKET-CLIENT connection... ")
 
-            Dim myReadBuffer(128) As Byte
-            Dim numberOfBytesRead As Integer
-
-            ' Reads blocks of at most 128 bytes until the host closes the stream and decodes the
-            ' bytes read with the same default encoding the host used.
+            ' Reads until the host closes the stream and decodes the bytes read with the same
+            ' default encoding the host used.
             Dim msRead As New System.IO.MemoryStream()
-            numberOfBytesRead = ns클라이언트.Read(myReadBuffer, 0, 128)
-            Do While numberOfBytesRead > 0
-                msRead.Write(myReadBuffer, 0, numberOfBytesRead)
-                numberOfBytesRead = ns클라이언트.Read(myReadBuffer, 0, 128)
-            Loop
+            ns클라이언트.CopyTo(msRead)
             Replay = System.Text.Encoding.Default.GetString(msRead.ToArray())
             AddUserMsg("SocketClient Received = " & Replay & "->ascii:")
             ' Only a change in the received text triggers a reload of the call list; the new text
