@@ -573,7 +573,6 @@ Public Class SA_ITEM
         ' An empty sheet means no data row matched both a partner and a positive item key, so f is
         ' disposed and the run ends.
         If f.fpS.RowCount = 0 Then
-            myConnection.Close()
             f.Dispose()
             Me.Cursor = Cursors.Arrow
             prg_start(False)
@@ -829,7 +828,6 @@ Public Class SA_ITEM
         ' RowCount was set from myList and never reduced, so this triggers only when the list
         ' itself was empty.
         If f.fpS.RowCount = 0 Then
-            myConnection.Close()
             f.Dispose()
             Me.Cursor = Cursors.Arrow
             prg_start(False)
