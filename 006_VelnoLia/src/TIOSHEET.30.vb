@@ -393,7 +393,6 @@ Partial Public Class TIOSHEET
                 End If
             End If
         Next
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.Cursor = oldCursor
         fp.Focus()
     End Sub
