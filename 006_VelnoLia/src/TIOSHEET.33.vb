@@ -305,7 +305,6 @@ Partial Public Class TIOSHEET
             Using Cn As New OleDb.OleDbConnection(config.ConnStr)
                 Cn.Open()
                 F작업로그기록(Cn, mDate & "-" & mJunNo, CStr("금액환경변경=>" & sender.Name), False, "", 0, mId)
-                Cn.Close()
             End Using
         Catch mErr
         End Try
