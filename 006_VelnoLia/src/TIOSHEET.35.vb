@@ -441,7 +441,6 @@ Partial Public Class TIOSHEET
             mUpdate = False
 
             If F전표보호(oConnection, False) = False Then
-                oConnection.Close()
                 Me.Cursor = Cursors.Arrow
                 Return
             End If
