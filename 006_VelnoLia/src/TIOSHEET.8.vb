@@ -198,7 +198,6 @@ Partial Public Class TIOSHEET
             ' If aoib fails, the date falls back to the clock, and the calendar redraw and aoif
             ' still run with that date.
             If aoib(cn2, True) = False Then
-                cn2.Close()
                 dt날짜.Value = config.x가상시계
                 aoeo = True
             End If
