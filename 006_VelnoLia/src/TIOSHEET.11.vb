@@ -243,12 +243,13 @@ Partial Public Class TIOSHEET
         pLOT.F읽기()
         ' The dialog is a second, new LOT_seek rather than the one read above. It is shown
         ' modally, so the return waits for it to close.
-        If (p품명규격.Length = 0) OrElse (pLOT.is완전일치검색(p품명규격) = False) Then
-            pLOT.Dispose() : pLOT = New LOT_seek(Me) : pLOT.ShowDialog()
-            Dim p연속 As Boolean = pLOT.did연속작업
-            pLOT.Dispose()
-            Return p연속
-        End If
+        Dim p검색창 As Boolean = (p품명규격.Length = 0) OrElse (pLOT.is완전일치검색(p품명규격) = False)
         pLOT.Dispose()
+        If p검색창 Then
+            Using pDlg As New LOT_seek(Me)
+                pDlg.ShowDialog()
+                Return pDlg.did연속작업
+            End Using
+        End If
     End Function
 End Class
