@@ -314,17 +314,8 @@ Public Class OwnClassesTests
     ''' </summary>
     <Fact>
     Public Sub 로그인정보_확인은_체크한_직원을_대기에서_뺀다()
-        Using cn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
-            cn.Open()
-            Dim cmd = cn.CreateCommand
-            cmd.CommandText = "INSERT INTO t_staff (sf_delcase, sf_id, logdate, sf_time, sf_display, bc_phone) VALUES ('K1', 'jung', 'PC2026-12-18 11:00', '', 9, '010-5555')"
-            cmd.ExecuteNonQuery()
-        End Using
-        Dim id As String = config.xID, level As String = config.xPassLevel
-        Dim layout As Decimal = util.cfg숫자("FORM")
-        config.xID = "MENU"
-        config.xPassLevel = New String("1"c, 400)
-        util.cfg("FORM", 1)
+        ProgramStart.Run(config.ConnStr, "INSERT INTO t_staff (sf_delcase, sf_id, logdate, sf_time, sf_display, bc_phone) VALUES ('K1', 'jung', 'PC2026-12-18 11:00', '', 9, '010-5555')")
+        ProgramStart.LogIn()
         Try
             menuGO.F폼실행("LogInPc", "LogInPc")
             Application.DoEvents()
@@ -336,16 +327,9 @@ Public Class OwnClassesTests
             Application.DoEvents()
             Assert.False(f.Visible)
         Finally
-            util.cfg("FORM", layout)
-            config.xID = id
-            config.xPassLevel = level
+            ProgramStart.LogOut()
         End Try
-        Using cn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
-            cn.Open()
-            Dim cmd = cn.CreateCommand
-            cmd.CommandText = "SELECT sf_display FROM t_staff WHERE sf_delcase = 'K1'"
-            Assert.Equal(3, CInt(cmd.ExecuteScalar()))
-        End Using
+        Assert.Equal(3, CInt(ProgramStart.Run(config.ConnStr, "SELECT sf_display FROM t_staff WHERE sf_delcase = 'K1'")))
     End Sub
 
     ''' <summary>
