@@ -42,6 +42,8 @@ Partial Public Class TIOSHEET
         Dim iseTAX_SEQ As Integer
         Dim sTEMP As String
 
+        Dim autokeyVAT As Integer
+        Dim newTable As New DataTable
         Dim pCN As New OleDbConnection(config.ConnStr)
         Try
         pCN.Open()
@@ -68,10 +70,8 @@ Partial Public Class TIOSHEET
         If InWorkKind = 22 Or InWorkKind = 23 Or InWorkKind = 28 Or InWorkKind = 31 Then
             m = Me.mJi
         End If
-        Dim autokeyVAT As Integer
 
         sTEMP = ""
-        Dim newTable As New DataTable
 
         '전자세금계산서 점검및 재발행,세금서만 발행
         If VatUtil.F계산서재발행(pCN, Me.mDate, m, Me.mJunNo, True, iseTAX_SEQ, iseTAX_WAY, autokeyVAT, sTEMP, newTable) = False Then
@@ -79,7 +79,9 @@ Partial Public Class TIOSHEET
             GoNextRow(True, True)
             Exit Sub
         End If
-        pCN.Close()
+        Finally
+            pCN.Close()
+        End Try
 
         config.Page = 0
         Dim frm계산서 As New Tio계산서
@@ -128,9 +130,6 @@ Partial Public Class TIOSHEET
 
         frm계산서.Dispose()
         GoNextRow(True, True)
-        Finally
-            pCN.Close()
-        End Try
     End Sub
 
     Private Sub bt조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt조회.Click
