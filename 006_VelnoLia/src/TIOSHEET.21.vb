@@ -78,7 +78,6 @@ Partial Public Class TIOSHEET
 
 		' Undoes the customer choice so the user can enter another one.
 		If IsSv = False Then
-			Cnn.Close()
 			mJi = 0
 			Me.Cursor = Cursors.Arrow
 			bt지판.Enabled = True
@@ -125,7 +124,6 @@ Partial Public Class TIOSHEET
 
 						Case 1
 						Case 0, 2
-							Cnn.Close()
 							mJi = 0
 							Me.Cursor = Cursors.Arrow
 							bt지판.Enabled = True
@@ -141,7 +139,7 @@ Partial Public Class TIOSHEET
 
 							' If F전표보호 fails, the method stops with the connection closed and the
 							' customer fields left as chosen.
-							If F전표보호(Cnn, False) = False Then Cnn.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
+							If F전표보호(Cnn, False) = False Then Me.Cursor = Cursors.Arrow : Exit Sub
 
 							Cnn.Close()
 
@@ -226,9 +224,6 @@ Partial Public Class TIOSHEET
 				tb사원.Text = mSaName
 				lb사원.Text = mSaName
 			Else
-				Cnn.Close()
-
-
 				bt사원.Enabled = True
 				tb사원.Visible = True
 
