@@ -87,7 +87,7 @@ Public Class TempUse
         fpUtil.spFIELD = New String(,) _
         {{"상호", "", ""}, {"가상거래처", "", ""}, {"발급일자", "", ""}, _
          {"유효일자", "", ""}, {"주소", "", ""}, {"전화번호", "", ""}, _
-         {"사용자정보", "", ""}, {"메모", "", ""}, {"종가산금액", "", ""}, {"묶음번호", "", ""}}
+         {"사용자정보", "", ""}, {"메모", "", ""}, {"종가산금액", "", ""}, {"묶음번호", "", ""}, {"택배회사", "", ""}}
         fpUtil.spEXTEND = New String(-1, -1) {}
         fpUtil.fp정의(False, True)
 
@@ -191,8 +191,9 @@ Public Class TempUse
             FpS.RowCount = FpS.RowCount + 1
             brno = FpS.RowCount - 1
 
-            v발급일자 = util.NullToStr(FreeDataView1(i)("상호"))
-            FpS.Cells(brno, fpUtil.pos("상호", True, True)).Text = v발급일자
+            FpS.Cells(brno, fpUtil.pos("상호", True, True)).Text = util.NullToStr(FreeDataView1(i)("상호"))
+            v발급일자 = util.NullToStr(FreeDataView1(i)("발급일자"))
+            FpS.Cells(brno, fpUtil.pos("발급일자", True, True)).Text = v발급일자
             ' Validity is the issue date plus 10 days, so an entry issued on the 1st shows the
             ' 11th.
             v유효일자 = util.DTOC4(util.CTOD(v발급일자).AddDays(10), False)
@@ -250,17 +251,19 @@ Public Class TempUse
         ' The active row is read before the empty check, but it is only used once the grid has
         ' rows.
         Dim rowind As Integer = FpS.ActiveRowIndex
-        Dim keyval As Integer
+        Dim keyval As String
         If FpS.RowCount = 0 Then Exit Sub
         If util.DTOC4(config.x가상시계, False) > config.KEYLIMIT Then MsgBox("이 프로그램은 사용기간이 만료되었습니다.") : Exit Sub
         If MsgBox("승인취소 됩니다~ 계속 하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         keyval = FpS.Cells(rowind, fpUtil.pos("발급일자", True, True)).Text
-        ' DataView.Find searches the sort key, so the view is re-sorted on 발급일자 before the lookup;
-        ' DataRetrieve later builds a fresh view with the normal sort.
-        FreeDataView1.Sort = "발급일자 desc"
+        ' DataView.Find searches the sort key, so the view is re-sorted on 발급일자, 상호 and 사용자정보
+        ' before the lookup; DataRetrieve later builds a fresh view with the normal sort.
+        FreeDataView1.Sort = "발급일자 desc, 상호, 사용자정보"
         ' keyval 로 검색을하여 변수에 가져온다,
 
-        KeyRow = FreeDataView1.Find(keyval)
+        KeyRow = FreeDataView1.Find(New Object() {keyval, _
+                                    FpS.Cells(rowind, fpUtil.pos("상호", True, True)).Text, _
+                                    FpS.Cells(rowind, fpUtil.pos("사용자정보", True, True)).Text})
         ' Find returns -1 when no row matches, and then nothing is written.
         If KeyRow > -1 Then
             ' The record is kept and marked as cancelled, with the memo showing who cancelled it
