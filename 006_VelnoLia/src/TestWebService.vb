@@ -28,9 +28,14 @@ Public Class TestWebService
 
     Private Sub bt접속키요청_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt접속키요청.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim 접속키요청 As New peltefen1443_80_WS_EOrder.WS_EOrder
-        tb접속키.Text = 접속키요청.LoginStr(tbWEBID.Text.Trim, tb아이디.Text.Trim, tb패스워드.Text.Trim)
-        Me.Cursor = Cursors.Arrow
+        Try
+            Dim 접속키요청 As New peltefen1443_80_WS_EOrder.WS_EOrder
+            tb접속키.Text = 접속키요청.LoginStr(tbWEBID.Text.Trim, tb아이디.Text.Trim, tb패스워드.Text.Trim)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
     Private Sub bt거래처등록SQL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처등록SQL.Click
