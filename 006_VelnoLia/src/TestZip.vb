@@ -17,8 +17,8 @@ Public Class TestZip
 
         CdZipNET1.ZIPFile = "d:\archive.zip"
         ' The label text already ends in a backslash, so picking C:\x gives the item list
-        ' d:\vod_media/C:\x\/ unchanged.
-        CdZipNET1.ItemList = "d:\vod_media/" & lb원본폴더.Text & "/"
+        ' C:\x\*.* for the files in that folder.
+        CdZipNET1.ItemList = lb원본폴더.Text & "*.*"
         CdZipNET1.RecurseFlag = False
         CdZipNET1.NoDirectoryNamesFlag = True
         CdZipNET1.ActionDZ = CType(4, CDZipNET.DZACTION)
