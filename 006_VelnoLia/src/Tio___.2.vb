@@ -1273,9 +1273,10 @@ F계산서처리_라인처리종료:
             End With
         Else
             ' Otherwise the customer row, which must exist, adds its note to the memo when not
-            ' blank. The first part of a split field becomes the VAT print name.
+            ' blank, unless the memo already holds that note. The first part of a split field
+            ' becomes the VAT print name.
             mDM = NullToStr(dt.Rows(0).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3399986))).Trim
-            If mDM.Length > 0 Then Me.tb비고.Text = Me.tb비고.Text & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3400006) & dt.Rows(0).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3400012)) : Me.tb비고.Text = Me.tb비고.Text.Trim
+            If mDM.Length > 0 AndAlso Not Me.tb비고.Text.Contains(NullToStr(dt.Rows(0).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3400012)))) Then Me.tb비고.Text = Me.tb비고.Text & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3400006) & dt.Rows(0).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3400012)) : Me.tb비고.Text = Me.tb비고.Text.Trim
             arr = drSPLIT(NullToStr(dt.Rows(0).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3400026))), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3400046), 2, 1000)
             Me.tbVAT인쇄상호.Text = arr(0)
         End If
