@@ -121,6 +121,7 @@ Public Class Tio수발주
     ''' qualifies, the dialog closes at once with OK and empty outputs.
     ''' </summary>
     Private Sub Tio수발주_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+        If mLoading Then Exit Sub
         KeyPreview = True
         ' Shared modal-window counter; Tio수발주_Closing decrements it.
         x모달창카운트 = x모달창카운트 + 1
@@ -175,7 +176,7 @@ Public Class Tio수발주
                         {"수량", xxPICEA, "(*)"}, _
                         {"수량", xxPICEA, "(입고)"}, _
                         {"수량", xxPICEA, "(주문)"}, _
-                        {"수량", xxPICPR, ""}, _
+                        {"금액", xxPICPR, ""}, _
                         {"원산지", "", ""}, _
                         {"상품바코드", "", ""}, _
                         {SaName("46"), "", ""}}
@@ -292,12 +293,12 @@ Public Class Tio수발주
             ssql = "SELECT 주문번호,주문일,입고번호,입고일, 확정, YES확정, NO확정,차량번호A,비고1,비고2,입고지," & _
                 "TIME(입고예정),매출처,확정1,확정2,입고예정,단위,매출처ID,입고일, 주문번호 AS Autokey" & _
                 " FROM 매입입고 WHERE 주문번호 > " & nCounter & " AND 종류 = " & mS수량 & "  GROUP BY 주문번호,주문일,입고번호,입고일, 확정, " & _
-                "YES확정, NO확정,차량번호A,비고1,비고2,입고지  ORDER BY 주문번호 "
+                "YES확정, NO확정,차량번호A,비고1,비고2,입고지,TIME(입고예정),매출처,확정1,확정2,입고예정,단위,매출처ID  ORDER BY 주문번호 "
         Else
             ssql = "SELECT 주문번호,주문일,입고번호,입고일, 확정, YES확정, NO확정,차량번호A,비고1,비고2,입고지," & _
                 "TIME(입고예정),매출처,확정1,확정2,입고예정,단위,매출처ID,입고일, 주문번호 AS Autokey" & _
                 " FROM 매입입고 WHERE 주문번호 > " & nCounter & " AND 종류 = " & mS수량 & " AND 매출처id = " & mCust & " AND 업체 = " & mJi & "  GROUP BY 주문번호,주문일,입고번호,입고일, 확정, " & _
-                "YES확정, NO확정,차량번호A,비고1,비고2,입고지  ORDER BY 주문번호 "
+                "YES확정, NO확정,차량번호A,비고1,비고2,입고지,TIME(입고예정),매출처,확정1,확정2,입고예정,단위,매출처ID  ORDER BY 주문번호 "
         End If
 
 
@@ -309,9 +310,9 @@ Public Class Tio수발주
         If mKind = 13 Then
             ssql = "SELECT Autokey AS 주문번호, 매입처item AS 매입처ItemUID, " & _
           "MAX(IIf(입고일<>''," & _
-          "IIf(확정='Y',1, IIf( IsNull(YES확정)=True,1, 0)) + _" & _
-          "IIf(확정1='Y',1, IIf( IsNull(YES확정1)=True,1, 0)) + _" & _
-          "IIf(확정2='Y',1, IIf( IsNull(YES확정2)=True,1, 0)) _" & _
+          "IIf(확정='Y',1, IIf( IsNull(YES확정)=True,1, 0)) + " & _
+          "IIf(확정1='Y',1, IIf( IsNull(YES확정1)=True,1, 0)) + " & _
+          "IIf(확정2='Y',1, IIf( IsNull(YES확정2)=True,1, 0)) " & _
          ",0)) END_CHK" & _
         " FROM 매입입고 WHERE AutoKey > " & mS금액 & " AND 종류 = 13  " & _
         "  group by Autokey, 매입처품명 " & _
@@ -322,9 +323,9 @@ Public Class Tio수발주
         Else
             ssql = "SELECT Autokey AS 주문번호, 매입처item AS 매입처ItemUID, " & _
           "MAX(IIf(입고일<>''," & _
-          "IIf(확정='Y',1, IIf( IsNull(YES확정)=True,1, 0)) + _" & _
-          "IIf(확정1='Y',1, IIf( IsNull(YES확정1)=True,1, 0)) + _" & _
-          "IIf(확정2='Y',1, IIf( IsNull(YES확정2)=True,1, 0)) _" & _
+          "IIf(확정='Y',1, IIf( IsNull(YES확정)=True,1, 0)) + " & _
+          "IIf(확정1='Y',1, IIf( IsNull(YES확정1)=True,1, 0)) + " & _
+          "IIf(확정2='Y',1, IIf( IsNull(YES확정2)=True,1, 0)) " & _
          ",0)) END_CHK" & _
         " FROM 매입입고 WHERE AutoKey > " & mS금액 & " AND 매출처id = " & mCust & " AND 업체 = " & mJi & " " & _
         "  group by Autokey, 매입처품명 " & _
@@ -740,7 +741,7 @@ Public Class Tio수발주
         If mLoading = False Then Exit Sub
 
         '-----납기계산된 결과를 정렬으로 볼지 잔량으로 볼지 정하기
-        Dim mStrs(2) As FarPoint.Win.Spread.SortInfo
+        Dim mStrs(1) As FarPoint.Win.Spread.SortInfo
         ' Index 0 (Case Else) and index 1 both sort by 주문번호 and then 순번, descending. The SortInfo
         ' flag False means descending.
         Select Case cb정렬.SelectedIndex
