@@ -511,7 +511,8 @@ Public Class Tio거래표
                                                                                                rd청구.CheckedChanged, _
                                                                                                rd영수.CheckedChanged, _
                                                                                                rd여백있을때만.CheckedChanged, _
-                                                                                               rd항상.CheckedChanged
+                                                                                               rd항상.CheckedChanged, _
+                                                                                               ck일괄발행입금내역.CheckedChanged
 
         ' Skipped while loading because Load makes one coloring pass at the end; afterwards blue
         ' marks checked and black unchecked.
