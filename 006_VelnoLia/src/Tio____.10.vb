@@ -41,7 +41,7 @@ Partial Public Class Tio전표찾기
                     보관장소 = fps.Cells(i, pVal.pos("보관장소", True, True)).Text
 
                     SqlCmd = ParamConn.CreateCommand
-                    SqlCmd.CommandText = "Select 제품명,수량 From  B" & 전표일자 & " Where 전표번호 = " & mJunNo
+                    SqlCmd.CommandText = "Select 전표번호,제품명,수량 From  B" & 전표일자 & " Where 전표번호 = " & mJunNo
 
                     Reader = SqlCmd.ExecuteReader
 
@@ -66,6 +66,10 @@ Partial Public Class Tio전표찾기
                             MsgBox("배송테이블에서 삭제할 전표가 존재 합니다.", MsgBoxStyle.Critical, "줄번호 " & i + 1)
                             Exit Sub
                     End Select
+                    If fps.Cells(i, pVal.pos("전표확정", True, True)).Value = True Then
+                        MsgBox("전표가 확정이 되어 있습니다.")
+                        Exit Sub
+                    End If
 
 
                     junnos.Add(mJunNo)
