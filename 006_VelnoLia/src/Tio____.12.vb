@@ -190,6 +190,7 @@ Partial Public Class Tio전표찾기
                             bcmd.CommandText = "Select cje from TCJE where cje2=?"
                             ma7 = Convert.ToInt32(util.NullToNum((bcmd.ExecuteScalar)))
                             If ma7 = 0 Then
+                                If seq > 0 Then 전표라인삭제(mday, mjun, cn2)
                                 MsgBox("차변계정번호가 존재하지 않습니다._Error_no=11", MsgBoxStyle.Critical, "거래처에 설정되지 않았음")
                                 Return False
                             End If
@@ -223,6 +224,7 @@ Partial Public Class Tio전표찾기
                             bcmd.CommandText = "Select cje_bun from TCJE_bun where CJE_BUN2=?"
                             ma2 = Convert.ToInt32(util.NullToNum((bcmd.ExecuteScalar)))
                             If ma2 = 0 Then
+                                If seq > 0 Then 전표라인삭제(mday, mjun, cn2)
                                 MsgBox("계정분류번호가 존재하지 않습니다.", MsgBoxStyle.Critical, "계정분류 문제")
                                 Return False
                             End If
@@ -257,6 +259,7 @@ Partial Public Class Tio전표찾기
                             bcmd.CommandText = "Select gwan_no from TGWAN where gwan_no2=?"
                             ma9 = Convert.ToInt32(util.NullToNum((bcmd.ExecuteScalar)))
                             If ma9 = 0 Then
+                                If seq > 0 Then 전표라인삭제(mday, mjun, cn2)
                                 MsgBox("계정관계번호가 존재하지 않습니다.", MsgBoxStyle.Critical, "계정관계 문제")
                                 Return False
                             End If
@@ -294,6 +297,7 @@ Partial Public Class Tio전표찾기
                             ma3 = Convert.ToInt32(util.NullToNum((bcmd.ExecuteScalar)))
                             If ma3 = 0 Then
                                 '거래처가 없는 경우
+                                If seq > 0 Then 전표라인삭제(mday, mjun, cn2)
                                 MsgBox("코드번호가 존재하지 않습니다.", MsgBoxStyle.Critical, "거래처 문제")
                                 Return False
                             End If
@@ -381,6 +385,15 @@ Partial Public Class Tio전표찾기
         MainUt.F작업로그기록(cn1, mday & " " & junNo, "전표-TIO-APCG", False, "", 0, "전표체크")
         Return True
     End Function '전표-APCG
+
+    ' Removes the lines of voucher mjun already written to the target day table.
+    Private Sub 전표라인삭제(ByVal mday As String, ByVal mjun As Integer, ByVal cn2 As OleDb.OleDbConnection)
+        Dim dcmd As OleDb.OleDbCommand = cn2.CreateCommand
+        dcmd.CommandText = "Delete from TIO_jun" & util.drLEFT(mday, 2) & " where mday=? and mjun=?"
+        dcmd.Parameters.Add("@MDAY", OleDb.OleDbType.Integer).Value = mday
+        dcmd.Parameters.Add("@mjun", OleDb.OleDbType.Integer).Value = mjun
+        dcmd.ExecuteNonQuery()
+    End Sub
 
 #End Region
 
