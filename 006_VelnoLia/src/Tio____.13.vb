@@ -96,7 +96,7 @@ Partial Public Class Tio전표찾기
             공급가 = CDec(dr("Foa"))
             부가세 = CDec(dr("Fex"))
             단가 = CDec(dr("Fsd"))
-            bigo = CStr(dr("bigoNULL"))
+            bigo = NullToStr(dr("bigoNULL"))
 
             Shopname = NullToStr(dr("Shopname"))
             품목명 = NullToStr(dr("품목명"))
