@@ -43,6 +43,7 @@ Partial Public Class Tio전표찾기
 
         If MsgBox("선택한 매출건에 대해서 '" & CStr(F.MARR.Length) & "'개 거래처에로 " & util.DTOC4(변경일자, False) & " 일자로 복제합니다 진행하겠습니까?", MsgBoxStyle.YesNo, "복제") = MsgBoxResult.No Then Exit Sub
 
+        C = -1
         For R = 0 To fps.RowCount - 1
             If fps.Cells(R, 0).Value = True AndAlso fps.Rows(R).Visible Then
                 C = R
@@ -51,6 +52,7 @@ Partial Public Class Tio전표찾기
             End If
         Next
 
+        If C < 0 Then Exit Sub
         R = C
 
         ' mCode, mJunNo and apag are taken from the source row here and stay set on the form after
@@ -138,9 +140,9 @@ Partial Public Class Tio전표찾기
 
             For i = 0 To aozo.Rows.Count - 1
                 With aozo.Rows(i)
-                    aozj.Parameters("@SEQ1").Value = EJUNDATE
+                    aozj.Parameters("@SEQ1").Value = .Item("매출구분")
                     aozj.Parameters("@SEQ2").Value = mSEQ1
-                    aozj.Parameters("@JUNDATE").Value = .Item("매출구분")
+                    aozj.Parameters("@JUNDATE").Value = EJUNDATE
                     aozj.Parameters("@PNTCUSTCODE").Value = .Item("거래처")
                     aozj.Parameters("@CUSTDANGA").Value = .Item("단가")
                     ' The customer column takes the picked customer code, and the remaining
@@ -177,7 +179,7 @@ Partial Public Class Tio전표찾기
 
             ' The customer's DSSA value is read only to make the work-log entry readable.
             stDSSA = CStr(DBUtil.GuraeReadFast(ParamConn, "Select DSSA from tblja where code=", F.MARR(R), False, False))
-            MainUt.F작업로그기록(ParamConn, mCode & ",전표번호=" & mSEQ & ",거래처=" & stDSSA & ",전표일자=" & EJUNDATE & ",일련번호=" & mSEQ1, "전표옮기기", False, mCode, mSEQ, "mCode,mJunNo,stDSSA,EJUNDATE,일련번호")
+            MainUt.F작업로그기록(ParamConn, mCode & ",전표번호=" & 전표번호 & ",거래처=" & stDSSA & ",전표일자=" & EJUNDATE & ",일련번호=" & mSEQ1, "전표옮기기", False, mCode, 전표번호, "mCode,mJunNo,stDSSA,EJUNDATE,일련번호")
 
         Next
 
