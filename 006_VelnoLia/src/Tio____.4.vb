@@ -107,7 +107,7 @@ Partial Public Class Tio전표찾기
         mCommand = ParamConn.CreateCommand
 
         ' D collects the detail conditions; each block adds " AND " only when D already has text,
-        ' so any mix of blocks joins correctly, and the WHERE is added once at the end.
+        ' so any mix of blocks joins correctly, and the conditions are joined to the query once at the end.
         D = ""
         If psql계정조건 <> "" Then
             If D <> "" Then D += " AND "
@@ -144,9 +144,9 @@ Partial Public Class Tio전표찾기
             End Select
         End If
 
-        ' An empty D adds no WHERE at all, so the join condition and the date range are the only
+        ' An empty D adds no condition at all, so the join condition and the date range are the only
         ' limits.
-        If D.Trim.Length > 0 Then D = " WHERE " & D
+        If D.Trim.Length > 0 Then D = " AND " & D
 
         계산서동기화DT = " FROM GTIT_JUNP A," _
               & "(SELECT BALNO,JUNDY,DJUN,DDAT,SST,JUNTY,SAUPJA,TOT_DAEBO_CODE,TOT_DAEBI_CODE," _
@@ -420,7 +420,7 @@ Partial Public Class Tio전표찾기
                         fps.Cells(i, mCol.pos("원격전표전송", True, True)).Value = True : fps.Rows(i).ForeColor = Color.Red
                     End If
 
-                    fps.Cells(i, mCol.pos("이메일", True, True)).Text = .Item("EMAIL") '이메일
+                    fps.Cells(i, mCol.pos("이메일", True, True)).Text = util.NullToStr(.Item("EMAIL")) '이메일
                     fps.Cells(i, mCol.pos("휴대폰", True, True)).Text = util.NullToStr(.Item("HP"))
                     fps.Cells(i, mCol.pos("아이디", True, True)).Text = JUNBIGO.아이디
                     fps.Cells(i, mCol.pos("단위1", True, True)).Text = util.NullToStr(.Item("DAN1"))
