@@ -201,6 +201,7 @@ Partial Public Class Tio전표찾기
             cn = New OleDb.OleDbConnection(config.ConnStr)
             ' One connection is opened for all the log writes in the loop and closed after it.
             cn.Open()
+            Try
             For EU = 0 To fps.RowCount - 1
                 If fps.Cells(EU, 0).Value = True Then
                     If fps.Rows(EU).Visible Then
@@ -217,7 +218,9 @@ Partial Public Class Tio전표찾기
                     End If
                 End If
             Next
+            Finally
             cn.Close()
+            End Try
             MsgBox("작업을 완료했습니다.", MsgBoxStyle.Information, "완료")
             bt검색_Click(sender, e)
         End If
