@@ -6,8 +6,6 @@ Partial Public Class Tio전표찾기
         Dim I As Integer
         Dim 전체건수, 견적건수, 정산건수, 주문건수, 배포건수, 출하건수, 예약건수, 결재건수, 문의건수, 발주건수 As Integer
 
-        ' An empty grid leaves every menu item as the previous popup left it.
-        If fps.RowCount = 0 Then Exit Sub
         For I = 0 To fps.RowCount - 1
             ' A row counts only if its checkbox in column 0 is ticked and it is not hidden by
             ' filtering.
