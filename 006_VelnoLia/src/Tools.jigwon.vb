@@ -74,9 +74,10 @@ Public Class JIGWON
     End Sub
 
     Private Sub bt데모사용자_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt데모사용자.Click
-        Dim objDemoDown As New DeskDemoDown
+        Using objDemoDown As New DeskDemoDown
 
-        objDemoDown.ShowDialog()
+            objDemoDown.ShowDialog()
+        End Using
 
     End Sub
 End Class
