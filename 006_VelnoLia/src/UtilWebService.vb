@@ -100,6 +100,7 @@ NEXT_SKEY:
         oDr.Conn = New System.Data.OleDb.OleDbConnection(oDr.ConnStr)
         oDr.Conn.Open()
         c오류내용 = oDr.ini.F공통처리초기화읽기(oDr)
+        oDr.Conn.Close()
         If c오류내용 <> "" Then
             Dim drget = dtPrice.NewRow
             drget("Good_Code") = "" : drget("Good_Name") = "" : drget("Good_Barcode") = ""
@@ -164,12 +165,12 @@ NEXT_SKEY:
             c복호화 = FEncry.F암호풀기(cUserKey)
         Catch ex As Exception
             c오류내용 = "복호화 도중 문제발생"
-            Exit Function
+            Return "오류발생:" & c오류내용
         End Try
 
         If util.drAT("#$%", c복호화, False) = 0 Then
             c오류내용 = "유효한 KEY가 아닙니다"
-            Exit Function
+            Return "오류발생:" & c오류내용
         End If
 
         Try
@@ -178,7 +179,7 @@ NEXT_SKEY:
             c패스워드 = Split(c복호화, "=#=")(2)
         Catch ex As Exception
             c오류내용 = "복호화 리턴키 문제발생"
-            Exit Function
+            Return "오류발생:" & c오류내용
         End Try
 
         UserKeyConStr = SupConStr(cWEBID, c아이디, False, "")
@@ -211,18 +212,19 @@ NEXT_SKEY:
                         & ";Initial Catalog=" & sentence_db & ";User Id=" & sentence_user _
                         & ";Password=" & FEncry.F디코드(sentence_pass)
             nUSERREF = sup_dr("WEBUSERREF")
-            c웹접속로그ID = CInt(util.NullToNum(sup_dr("ORDERNO")))
+            c웹접속로그ID = CInt(util.NullToNum(sup_dr("LOGINCOUNT")))
             sup_dr.Close()
 
             If is최근접속기록 = True Then
                 supcmd.Parameters.Clear()
                 supcmd.Parameters.AddWithValue("LASTLOGCOM", c아이디.ToUpper)
-                supcmd.CommandText = "Update BASE_WEB Set LASTLOGIN = '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "', LASTLOGCOM = ?, LOGINCOUNT = " & (c웹접속로그ID + 1) & " Where WEBID = " & nUSERREF
+                supcmd.Parameters.AddWithValue("WEBID", cWEBID)
+                supcmd.CommandText = "Update BASE_WEB Set LASTLOGIN = '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "', LASTLOGCOM = ?, LOGINCOUNT = " & (c웹접속로그ID + 1) & " Where WEBID = ?"
                 supcmd.ExecuteNonQuery()
             End If
         Catch ex As Exception
             c오류내용 = "초회사 DB 문제발생"
-            Exit Function
+            SupConStr = "오류발생:" & c오류내용 : Exit Function
         Finally
             supconn.Close()
         End Try
@@ -366,13 +368,15 @@ NEXT_SKEY:
     End Function
 
     Public Function SqlGetDate() As Date
+        Dim i_conn As OleDb.OleDbConnection = Nothing
         Try
-            Dim i_conn As New OleDb.OleDbConnection(config.HostConnStr), i_cmd As OleDb.OleDbCommand
+            i_conn = New OleDb.OleDbConnection(config.HostConnStr) : Dim i_cmd As OleDb.OleDbCommand
             i_conn.Open() : i_cmd = i_conn.CreateCommand
             i_cmd.CommandText = "SELECT GETDATE() AS TDATE" : SqlGetDate = i_cmd.ExecuteScalar
-            i_conn.Close()
         Catch ex As Exception
             SqlGetDate = Now : util.F에러리포트("SQL서버 시간조회 오류:" & ex.Message, , False) : Exit Function
+        Finally
+            If i_conn IsNot Nothing Then i_conn.Close()
         End Try
     End Function
 
@@ -418,7 +422,7 @@ NEXT_SKEY:
         Try
             NoneQryHomeWeb = svc.NoneQryHome64(encoded, errMsg)
         Catch ex As Exception
-            NoneQryHomeWeb = False
+            NoneQryHomeWeb = False : errMsg = ex.Message
         End Try
     End Function
 
@@ -430,6 +434,8 @@ NEXT_SKEY:
             conn.Open() : cmd = conn.CreateCommand : cmd.CommandText = sql : cmd.ExecuteNonQuery() : conn.Close()
         Catch ex As Exception
             errMsg = ex.Message : Return False
+        Finally
+            conn.Close()
         End Try
         Return True
     End Function
