@@ -190,7 +190,7 @@ Partial Public Class VATMULTI
             crb("첨부파일") = NullToStr(dcr("첨부파일"))
             crb("공급가액") = NullToNum(dcr("공급가액"))
             crb("적요") = NullToStr(dcr("적요"))
-            crb("부가세액") = NullToStr(dcr("부가세액"))
+            crb("부가세액") = NullToNum(dcr("부가세액"))
             crb("외국환거래번호") = NullToStr(dcr("외국환거래번호"))
             c_new.Rows.Add(crb)
 
@@ -229,10 +229,8 @@ Partial Public Class VATMULTI
                 Case Else
                     t_msg = "일자 = '" + a_str + "'" + " and " + bcomp + " and 홈택스전송 = " + CType(sort_order, String) + msg1
             End Select
-            ' When asl is set and a_cst is blank, bb's existing view filter is left as it was.
-            If asl = False OrElse a_cst.Trim.Length > 0 Then
-                bb.DefaultView.RowFilter = t_msg
-            End If
+            ' bb's view filter is replaced on every call, so each call sees only its own period and batch.
+            bb.DefaultView.RowFilter = t_msg
             For idx = 0 To bb.DefaultView.Count - 1
                 ' is_rec is only ever set to True here, and only when at least one card row
                 ' passes. The caller's value survives when none do.
