@@ -156,7 +156,7 @@ Partial Public Class VATMULTI
         ' 화면초기화 forces these controls to fixed values and hides them.
         If 예약거래ddate조건 = "" Then
             s = s & STRZERO(cb정렬.SelectedIndex, 2)
-            s = s & DTOC4(dt1.Value, False) & DTOC4(dt1.Value, False)
+            s = s & DTOC4(dt1.Value, False) & DTOC4(dt2.Value, False)
 
 
             ' Each check box or radio button adds exactly one character, "1" or "0". The order of
