@@ -52,6 +52,7 @@ Partial Public Class VATMULTI
         ' The connection stays open for the whole search and is closed only after the note lists
         ' are built at the end.
         Dim cn As New OleDb.OleDbConnection(config.ConnStr)
+        Try
         cn.Open()
 
         '전자계산서수정
@@ -95,7 +96,7 @@ Partial Public Class VATMULTI
             ' A nonzero fixed branch in config adds a condition requiring both branch columns to
             ' equal it.
             If config.x지점고정 <> 0 Then
-                SorS = SorS + " WHERE (지점코드 = " + CType(config.x지점고정, String) + " AND 매출지점코드 = " + CType(config.x지점고정, String) + ")"
+                SorS = SorS + If(bit1 + bit2 > 0, " AND", " WHERE") + " (지점코드 = " + CType(config.x지점고정, String) + " AND 매출지점코드 = " + CType(config.x지점고정, String) + ")"
             End If
             ' The reserved-transaction date condition is appended unchanged, after all other
             ' conditions.
@@ -603,6 +604,10 @@ Partial Public Class VATMULTI
         bt검색.BackColor = SystemColors.Control
         bt검색.ForeColor = Black
         Cursor = Cursors.Arrow
+        Finally
+            cn.Close()
+            Cursor = Cursors.Arrow
+        End Try
     End Sub
 
 End Class
