@@ -77,7 +77,7 @@ Partial Public Class VATMULTI
                     ' rounds to 10009 with VAT 1001; Int(1000.9) = 1000 < 1001, so it becomes
                     ' 10010 and 1000.
                     If ck총액나누기.Checked AndAlso bx총액나누기 = True AndAlso d총부가세 = 0 Then
-                        d합 = .Cells(nRow, kd.pos("공급가액")).Value + .Cells(nRow, kd.pos("세액")).Value
+                        d합 = d총금액 + d총부가세
                         d공급가액 = ROUND(d합 / 1.1, 0)
                         d부가세 = d합 - d공급가액
                         If Int(d공급가액 / 10) < d부가세 Then
