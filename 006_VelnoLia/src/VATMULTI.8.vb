@@ -89,7 +89,7 @@ Partial Public Class VATMULTI
             FpsDB.Cells(행, FP유틸DB.pos("지출명", True, True)).Text = 지출명
             FpsDB.Cells(행, FP유틸DB.pos("지출명2", True, True)).Text = sv공급자대체("OWNER_NAME1", "", "", False, SAUP정식)
             FpsDB.Cells(행, FP유틸DB.pos("지출명3", True, True)).Text = sv공급자대체("OWNER_NAME2", "", "", False, SAUP정식)
-            FpsDB.Cells(행, FP유틸DB.pos("사원번호", True, True)).Text = 현재번호
+            FpsDB.Cells(행, FP유틸DB.pos("사원번호", True, True)).Text = FpS.Cells(현재번호, FP유틸.pos("사원번호", True, True)).Text
             FpsDB.Cells(행, FP유틸DB.pos("품목", True, True)).Text = FpS.Cells(현재번호, FP유틸.pos("품목", True, True)).Text
             ' For example 증빙명 카드 and 품목 식대 give 카드 외 식대.
             FpsDB.Cells(행, FP유틸DB.pos("적요", True, True)).Text = 증빙명 + " 외 " + 품목
