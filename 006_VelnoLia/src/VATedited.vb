@@ -117,7 +117,7 @@ Public Class VATedited
         If rd기재착오정정.Checked Or rd신용장사후개설.Checked Then
             dt작성.Enabled = False
         Else
-            dt작성.Enabled = True
+            dt작성.Enabled = Not is건별수정계산서
         End If
     End Sub
 End Class
