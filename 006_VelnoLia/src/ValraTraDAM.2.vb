@@ -164,6 +164,7 @@ Partial Public Class ValraTraDAM
 
         ' The four lookup results are joined into one string for a single cell.
         cellDB저장("t_CREDITCARD", D.seek일반검색("t_CREDIT_KIND1") & D.seek일반검색("t_CREDIT_KIND2") & D.seek일반검색("t_CREDIT_KIND3") & D.seek일반검색("t_CREDIT_KIND4"))
+        D.Dispose()
 
         DB불러오기()
 
@@ -331,6 +332,7 @@ Partial Public Class ValraTraDAM
         frmPV.is중간범위인쇄 = True
         ' Modal: the handler returns only after the preview closes.
         frmPV.ShowDialog()
+        frmPV.Dispose()
         '-----------------------------------------------------------
     End Sub
 
