@@ -15,7 +15,7 @@ Partial Public Class ValraTraPopUp
     ''' <summary>
     ''' Restoring Normal first makes the saved numbers describe the restored window, not a
     ''' maximized or minimized one. The string is built as height (4 characters), width (4), top
-    ''' (5) and left (5), the same positions that Sub_Size조정 reads back.
+    ''' (5) and left (5), the same positions that Sub_Size조정 reads back, followed by SCv.
     ''' </summary>
     Private Sub form는_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.WindowState = FormWindowState.Normal
@@ -24,6 +24,7 @@ Partial Public Class ValraTraPopUp
         Sc = Sc & drSTR(Me.Width, 4)
         Sc = Sc & drSTR(Me.Top, 5)
         Sc = Sc & drSTR(Me.Left, 5)
+        Sc = Sc & SCv
         ' Skips the config write when the layout is unchanged from the string loaded at
         ' startup.
         If SCu = Sc Then Exit Sub
@@ -122,14 +123,17 @@ Partial Public Class ValraTraPopUp
         Dim cn As New OleDb.OleDbConnection(ConnStr)
         cn.Open()
         Dim pc, pb규격이상, pb규격이하, pb한도 As Decimal
-        Dim ps As String
-        pb규격이하 = CUSTJAN_DATE(cn, DTOC(x서버시계, False, 0), -1, CInt(dt거래처.Rows(0)("일반처리번호")), pb규격이상, pc, False)
+        Dim ps As String = ""
+        Try
+            pb규격이하 = CUSTJAN_DATE(cn, DTOC(x서버시계, False, 0), -1, CInt(dt거래처.Rows(0)("일반처리번호")), pb규격이상, pc, False)
 
-        ps = TRG(pb규격이하, xxPICGUM, "X").Trim
-        cellDB저장("일반순번", ps)
-        ' The connection is needed only for the CUSTJAN_DATE call, so it is closed before the
-        ' remaining cells are filled.
-        cn.Close()
+            ps = TRG(pb규격이하, xxPICGUM, "X").Trim
+            cellDB저장("일반순번", ps)
+        Finally
+            ' The connection is needed only for the CUSTJAN_DATE call, so it is closed before the
+            ' remaining cells are filled.
+            cn.Close()
+        End Try
         cellDB저장("거래처", NullToStr(dt거래처.Rows(0)("코드"))) : cellDB저장("거래처명", NullToStr(dt거래처.Rows(0)("상호")))
         pb한도 = NullToNum(dt거래처.Rows(0)("일반지급한도"))
         cellDB저장("장려금한도", TRA(pb한도, xxPICGUM, "X", -1, -1).Trim)
@@ -165,7 +169,7 @@ Partial Public Class ValraTraPopUp
             Catch ex As Exception
                 F에러리포트("시트에  [" & al일반항목(i) & "]항목이 없습니다.[" & dict일반항목값(pb), "1", False)
             End Try
-            If (al일반항목(i) = "박스수" OrElse al일반항목(i) = "실물수") Then
+            If (al일반항목(i) = "#박스수" OrElse al일반항목(i) = "#실물수") Then
                 ' These two cells stay editable only when the 일자종목 setting reads 0. In 출력 mode
                 ' they are always locked.
                 Me.fpS.Cells(pc0, pc1).Locked = BooIF(cfg숫자("-", "일자종목", "") = 0, False, True)
@@ -176,7 +180,7 @@ Partial Public Class ValraTraPopUp
 
         '매출, 할인율, 결제조건, 할인설명, 
 
-        cellDB저장("일반단가", seek일반검색("매출") & seek일반검색("할인율") & seek일반검색("결제조건") & seek일반검색("할인설명"))
+        cellDB저장("일반단가", seek일반검색("#매출") & seek일반검색("#할인율") & seek일반검색("#결제조건") & seek일반검색("#할인설명"))
     End Sub
 
     ''' <summary>
@@ -199,11 +203,12 @@ Partial Public Class ValraTraPopUp
         Return ""
     End Function
     ''' <summary>
-    ''' Writes the same way as cell일반저장, but only into "##" field cells.
+    ''' Writes the same way as cell일반저장, but only into "##" field cells; the name is given
+    ''' without the "##" that the cell text carries.
     ''' </summary>
     Public Sub cellDB저장(ByVal c필드 As String, ByVal c값 As String)
         ' 일반항목 및 값.....
-        Dim pb As Integer = al필드.IndexOf(c필드)
+        Dim pb As Integer = al필드.IndexOf("##" & c필드)
         If pb > -1 Then Me.fpS.Cells(xy필드(pb)(0), xy필드(pb)(1)).Text = c값
     End Sub
 
