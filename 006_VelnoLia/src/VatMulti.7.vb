@@ -247,10 +247,10 @@ k1:
             ' When 품목별합산처리 is checked, items with code 0 are left out; when it is unchecked, every
             ' item is listed.
             If ck품목별합산처리.Checked = False Or (ck품목별합산처리.Checked = True And (apjg(j) <> 0)) Then
-                ' Each entry holds 0, the text of FpsDB's N총공급가액 column, the item name, the 대분류
+                ' Each entry holds 0, the text of FpsDB's 총공급가액 column, the item name, the 대분류
                 ' value, the unit price, the VAT unit price, the supply value, the tax, the spec,
                 ' and 대분류 again.
-                apjd(i).Add(New Object() {0, FpsDB.Cells(i, apjp.pos("N총공급가액", True, True)).Text, apjn(j), ItemUT.ItemReadFast(ParamConn, "대분류", apjg(j), False, False), apjh(j), apji(j), apjj(j), apjk(j), apjm(j), ItemUT.ItemReadFast(ParamConn, "대분류", apjg(j), False, False)})
+                apjd(i).Add(New Object() {0, FpsDB.Cells(i, apjp.pos("총공급가액", True, True)).Text, apjn(j), ItemUT.ItemReadFast(ParamConn, "대분류", apjg(j), False, False), apjh(j), apji(j), apjj(j), apjk(j), apjm(j), ItemUT.ItemReadFast(ParamConn, "대분류", apjg(j), False, False)})
             End If
         Next
 
