@@ -41,6 +41,7 @@ Partial Module VatUtil
             oda.SelectCommand.Parameters.AddWithValue("mm1_splyr_s_no", s전송년월)
             oda.Fill(dt1)
         Catch ex As Exception
+            ELconn.Close()
             Return "dr_vat.p전자계산서송신건수: "
         End Try
 
@@ -50,6 +51,7 @@ Partial Module VatUtil
             n전송건수 = Convert.ToInt32(NullToNum(dt1.Rows(0).Item("mm3_trnsc")))
             s공급자사번호 = NullToStr(dt1.Rows(0).Item("mm1_splyr_s_no"))
         Else
+            ELconn.Close()
             Return False
         End If
 
