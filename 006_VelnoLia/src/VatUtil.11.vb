@@ -112,11 +112,15 @@ Partial Module VatUtil
             ' result is treated the same as a connection failure.
             nID = cm.ExecuteScalar
             If nID = 0 Then
+                Call tran.Rollback()
+                _CONN.Close()
                 Return "발행시스템 연결문제가 있습니다. 관리자에게 문의하세요"
             End If
 
 
         Catch ex As Exception
+            Call tran.Rollback()
+            _CONN.Close()
             Return "발행시스템 연결문제가 있습니다. 관리자에게 문의하세요" & ex.Message & "<"
         End Try
 
