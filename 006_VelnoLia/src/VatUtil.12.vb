@@ -148,6 +148,8 @@ Partial Module VatUtil
                     bt실행_Click = "OK"
                 Catch ex As Exception
                     bt실행_Click = "실패입니다" & ex.Message
+                Finally
+                    conn.Close()
                 End Try
                 ' Exit Function keeps the first branch from falling into the second check, since
                 ' its result is already set.
@@ -169,6 +171,8 @@ Partial Module VatUtil
                     bt실행_Click = "OK"
                 Catch ex As Exception
                     bt실행_Click = "실패2입니다" & ex.Message
+                Finally
+                    conn.Close()
                 End Try
 
             Else
