@@ -386,7 +386,7 @@ Partial Module VatUtil
         ' Only the first column of the first row, eTAX_SEQ, is examined. A zero there returns
         ' False, while a positive value hands the period, the single/multiple flag and both quoted
         ' business lists to aplt.
-        If dt.Rows(0)(0) = 0 Then
+        If dt.Rows.Count = 0 OrElse dt.Rows(0)(0) = 0 Then
             Return False
         End If
 
