@@ -308,6 +308,7 @@ Partial Module VatUtil
                 cReturn = util.NullToStr(.Item("STAT_CD"))
             End With
         Else
+            fm상태수정.Dispose()
             Return "전자계산서레코드가 없음"
         End If
 
@@ -331,7 +332,9 @@ Partial Module VatUtil
         End With
 
         autokeyVAT = fm상태수정.autokeyVAT
-        Return fm상태수정.cReturn
+        cReturn = fm상태수정.cReturn
+        fm상태수정.Dispose()
+        Return cReturn
     End Function
     Public Function F확실한싱크(ByVal autokey As Integer, ByVal eTAX_SEQ As Integer, ByVal eTAX_WAY As Integer, ByVal c사용사업자 As String, ByVal c상태 As String) As String
         Dim cAutokey As String
