@@ -60,7 +60,7 @@ Partial Module VatUtil
         C.Open()
         Dim cmd1 = C.CreateCommand
         ' mamaVATItem1 is an Integer, so only digits are joined into this SQL text.
-        cmd1.CommandText = "select count(*) from" & " 樓貸架照鄶슬냅때接지_MGTVAT where 번어=" & mamaVATItem1
+        cmd1.CommandText = "select count(*) from" & " 樓貸架照鄶슬냅때接지 where 번어=" & mamaVATItem1
 
         ' A count of zero means the item has not been recorded yet, so a marker row is inserted
         ' and the send goes on. Any other count takes the Else branch: C is closed, SIGN is called
@@ -71,13 +71,14 @@ Partial Module VatUtil
             Try
                 ' The marker's time value is formatted from config.x서버시계, not from the local
                 ' clock.
-                cmd1.CommandText = "insert into 樓貸架照鄶슬냅때接지(번어, 衍벤) Handled" & " values('" & Format(config.x서버시계, "年期범도") & "'," & mamaVATItem1
+                cmd1.CommandText = "insert into 樓貸架照鄶슬냅때接지(번어, 衍벤)" & " values(" & mamaVATItem1 & ",'" & Format(config.x서버시계, "年期범도") & "')"
                 cmd1.ExecuteNonQuery()
             Catch exx As Exception
                 F에러리포트(" 樓貸어제 취빈效: " & exx.Message &
                             "_접속_명령" & cmd1.CommandText, "적제에샅밥", False)
 
                 MsgBox(" 樓貸어제_번어 슬냅때접 레제껸삔", MsgBoxStyle.Critical, " 樓貸어제_번어 슬냅때接꽉슬냅때__" & mamaVATItem1)
+                C.Close()
                 Return False
             End Try
 
@@ -130,11 +131,15 @@ Partial Module VatUtil
                 xSuno = dcmd.ExecuteScalar
                 If xSuno = 0 Then
                     MsgBox("番了警속번어찮槨0", MsgBoxStyle.Critical, "_젯샴샘뇟")
+                    drVat.Rollback()
+                    conn2.Close()
                     C.Close()
                     Return False
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "토綾렷")
+                drVat.Rollback()
+                conn2.Close()
                 C.Close()
                 Return False
             End Try
@@ -455,8 +460,8 @@ Partial Module VatUtil
         End If
 
         dcmd.Parameters("@ep_tax_id").Value = "01"
-        dcmd.Parameters("@re_div").Value = "과세문화_기타"
         dcmd.Parameters("@hj_remark").Value = ""
+        dcmd.Parameters("@gita").Value = ""
 
         ' s예비 is used three ways: for @yuid with "[" removed (plus a suffix on the old host), as
         ' the fallback item text for line items, and as the start of the log summary.
@@ -587,10 +592,10 @@ Partial Module VatUtil
 
                         ' The emptiness check reads the net column, but the value written comes
                         ' from the matching amount column. When the net text is blank, the value
-                        ' is left as Nothing instead of a parsed zero. The tax amount below
+                        ' is written as DBNull instead of a parsed zero. The tax amount below
                         ' follows the same pattern on its own column.
                         If sddm.Trim = "" Then
-                            dcmd.Parameters("?s_amt").Value = Nothing
+                            dcmd.Parameters("?s_amt").Value = DBNull.Value
                         Else
                             dcmd.Parameters("?s_amt").Value = drVAL(FpS.Cells(pRow, f.pos("밥뚤價" & PSTR(i), True, True)).Text, True)
                         End If
@@ -598,7 +603,7 @@ Partial Module VatUtil
 
 
                         If sSVAT.Trim = "" Then
-                            dcmd.Parameters("?v_amt").Value = Nothing
+                            dcmd.Parameters("?v_amt").Value = DBNull.Value
                         Else
                             dcmd.Parameters("?v_amt").Value = drVAL(FpS.Cells(pRow, f.pos("밥亮價" & PSTR(i), True, True)).Text, True)
                         End If
@@ -620,7 +625,7 @@ Partial Module VatUtil
             Else
                 ' With slip entries, every line shares the first group's item text (or the s예비
                 ' fallback). Each entry is indexed as a list: elements 2 and 3 give the name and
-                ' number, 4 and 5 the amounts, where zero becomes Nothing, and 6 and 7 the
+                ' number, 4 and 5 the amounts, where zero becomes DBNull, and 6 and 7 the
                 ' remaining amounts.
                 s첫품목 = STRT(FpS.Cells(pRow, f.pos("밥亮놂" & PSTR(1), True, True)).Text, " - ", "")
                 If s첫품목.Trim = "" Then
@@ -637,14 +642,14 @@ Partial Module VatUtil
                     dcmd.Parameters("?damdang_sabun").Value = al실거래전표(i)(3)
                     skpl = al실거래전표(i)(4)
                     If skpl = 0 Then
-                        dcmd.Parameters("?s_amt").Value = Nothing
+                        dcmd.Parameters("?s_amt").Value = DBNull.Value
                     Else
                         dcmd.Parameters("?s_amt").Value = skpl
                     End If
 
                     SVAT = al실거래전표(i)(5)
                     If SVAT = 0 Then
-                        dcmd.Parameters("?v_amt").Value = Nothing
+                        dcmd.Parameters("?v_amt").Value = DBNull.Value
                     Else
                         dcmd.Parameters("?v_amt").Value = SVAT
                     End If
