@@ -217,12 +217,18 @@ Partial Module VatUtil
         If al실거래전표.Count > 0 Then
             ' This point is reached only when at least one slip was passed in. With an empty list,
             ' the line items stored for this key are neither deleted nor changed. The old items
-            ' are found by matching com against autokey, and the key is concatenated into the SQL
+            ' are found by matching parent_no against autokey, and the key is concatenated into the SQL
             ' text.
             cm = cn.CreateCommand
-            cm.CommandText = "delete from 계산서매출매입사용품목 where com = " & autokey
+            cm.CommandText = "delete from 계산서매출매입사용품목 where parent_no = " & autokey
             Debug.WriteLine(cm.CommandText)
-            cm.ExecuteNonQuery()
+            Try
+                cm.ExecuteNonQuery()
+            Catch ex As Exception
+                cn.Close()
+                MsgBox(ex.Message & vbCrLf & cm.CommandText, MsgBoxStyle.Critical, "Query 에러")
+                Return False
+            End Try
 
             '계산서매출매입사용품목insert
             Dim cmDetail As OleDb.OleDbCommand = cn.CreateCommand
