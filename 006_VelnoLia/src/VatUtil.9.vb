@@ -63,7 +63,7 @@ Partial Module VatUtil
                 ReDim Preserve a항목테이블(13)
             ElseIf i복수공급자 > 0 Then
                 s거래처별복수공급자정보 = oDr.svRCOMPxx(i복수공급자)
-                a항목테이블 = Split(s거래처별복수공급자정보, SS_분리자)
+                a항목테이블 = Split(s거래처별복수공급자정보, SS_항목)
                 ReDim Preserve a항목테이블(13)
             End If
         End If
