@@ -38,9 +38,9 @@ Public Class Ver
             lb다운로드중.Visible = True
             lb다운로드중.Text = "현재 최신 버전입니다"
 
+        Else
+            bt업데이트.Enabled = True
         End If
-
-        bt업데이트.Enabled = True
 
         bt직전버전되돌리기.Visible = File.Exists(config.XDIR & "ver_back.sql")
 
@@ -276,6 +276,10 @@ Public Class Ver
 
 
     Public Sub uni2007다운로드()
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf uni2007다운로드))
+            Exit Sub
+        End If
         '========================================================================
 
         Dim 설치경로 As String
@@ -328,7 +332,7 @@ Public Class Ver
             Dim webup As New System.Net.WebClient
 
             If util.cfg숫자("Updater", "서버", "") = 0 Then
-
+                File.Delete(config.XDIR & "VelnoLia_down.txt")
 
                 webup.DownloadFile("http://update.example/VelnoLia.txt", config.XDIR & "VelnoLia_down.txt")
 
@@ -447,6 +451,9 @@ Public Class Ver
 
             If MainUt.F업데이터다운로드() = False Then
                 config.n메인폼.Cursor = Cursors.Arrow
+                pb시디.Visible = False
+                lb다운로드중.Visible = False
+                bt업데이트.Enabled = True
 
                 Exit Sub
             End If
@@ -533,12 +540,14 @@ Public Class Ver
 
             ' 마이너 버전업
             cmd.Parameters.Clear()
-            cmd.CommandText = "update 새버전 set list = '" & config.VER_NO_SUB & "'"
-
+            cmd.CommandText = "update 새버전 set list = '" & config.VER_NO_SUB & "' where import_Key = '지원' and num = ?"
+            cmd.Parameters.AddWithValue("@num", tb새버전입력.Text)
             cmd.ExecuteNonQuery()
 
-            cmd.CommandText = "update 새버전 set memo = ?"
+            cmd.Parameters.Clear()
+            cmd.CommandText = "update 새버전 set memo = ? where import_Key = '지원' and num = ?"
             cmd.Parameters.AddWithValue("@memo", util.drLEFT(tb버전업내용.Text, 255))
+            cmd.Parameters.AddWithValue("@num", tb새버전입력.Text)
             cmd.ExecuteNonQuery()
 
             conn.Close()
