@@ -209,15 +209,18 @@ Public Class WEBID
         Dim nDOC As Integer
         Dim cn As New OleDb.OleDbConnection(SMARTconnStr)
         cn.Open()
-        Dim cmd As OleDb.OleDbCommand = cn.CreateCommand
-        For i As Int32 = 0 To fpS.RowCount - 1
-            If fpS.Cells(i, 0).Value = True Then
-                nDOC = fpS.Cells(i, xFieldSET.pos("번호1", True, True)).Value
-                cmd.CommandText = "DELETE FROM WEBHISW WHERE NO = " & nDOC '데이터삭제
-                cmd.ExecuteNonQuery()
-            End If
-        Next
-        cn.Close()
+        Try
+            Dim cmd As OleDb.OleDbCommand = cn.CreateCommand
+            For i As Int32 = 0 To fpS.RowCount - 1
+                If fpS.Cells(i, 0).Value = True Then
+                    nDOC = fpS.Cells(i, xFieldSET.pos("NO", True, True)).Value
+                    cmd.CommandText = "DELETE FROM WEBHISW WHERE NO = " & nDOC '데이터삭제
+                    cmd.ExecuteNonQuery()
+                End If
+            Next
+        Finally
+            cn.Close()
+        End Try
         Call WebID조회5()
     End Sub
 
@@ -253,17 +256,19 @@ Public Class WEBID
         Dim row As Int32 = fpS.ActiveRowIndex
         Dim id As String = fpS.Cells(row, xFieldSET.pos("로그인ID", True, True)).Text
         Dim nm As String = fpS.Cells(row, xFieldSET.pos("사용자명", True, True)).Text
-        nDOC = fpS.Cells(row, xFieldSET.pos("번호1", True, True)).Value
+        nDOC = fpS.Cells(row, xFieldSET.pos("NO", True, True)).Value
         If MsgBox("비밀번호를 초기화 하시겠습니까?", vbYesNo, id + "(" + nm) = MsgBoxResult.No Then Exit Sub
         Dim cn As New OleDb.OleDbConnection(SMARTconnStr)
         cn.Open()
-        Dim cmd As OleDb.OleDbCommand = cn.CreateCommand
-        cmd.CommandText = "UPDATE WEBHISW SET pw='LormeLia', 상태='', " & _
-                          "1회접속여부='Y' " & _
-                          "WHERE NO = " & nDOC
-        cmd.ExecuteNonQuery()
-
-        cn.Close()
+        Try
+            Dim cmd As OleDb.OleDbCommand = cn.CreateCommand
+            cmd.CommandText = "UPDATE WEBHISW SET pw='LormeLia', 상태='', " & _
+                              "1회접속여부='Y' " & _
+                              "WHERE NO = " & nDOC
+            cmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
 
 
         Call WebID조회5()
@@ -274,7 +279,7 @@ Public Class WEBID
         Dim row As Int32 = fpS.ActiveRowIndex
         Dim id As String = fpS.Cells(row, xFieldSET.pos("로그인ID", True, True)).Text
         Dim nm As String = fpS.Cells(row, xFieldSET.pos("사용자명", True, True)).Text
-        Dim nDOC As Integer = fpS.Cells(row, xFieldSET.pos("번호1", True, True)).Value
+        Dim nDOC As Integer = fpS.Cells(row, xFieldSET.pos("NO", True, True)).Value
         Dim dlg As New DATAREAD2
         dlg.c메시지 = "상호]"
         dlg.c메시지2 = "사업번호]"
