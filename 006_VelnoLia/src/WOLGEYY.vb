@@ -361,6 +361,7 @@ Public Class WOLGEYY
         Do While BOOLREAD
             If BOOLFIRST = True Then
                 myAMT = mydr("순금액")
+                myYM = util.drLEFT(mydr("YYMM"), 7)
                 BOOLFIRST = False
             End If
             ' A row counts if 월 전체 is checked, or if the two characters at position 9 of 수입일자,
@@ -571,7 +572,9 @@ Public Class WOLGEYY
         ' the row above it, because that column holds a per-row 순금액 rather than an amount to add.
         ff.P합계출력(ff.fpS, 0)
 
-        ff.fpS.Cells(ff.fpS.RowCount - 1, ff.POS("항목14", True)).Text = ff.fpS.Cells(ff.fpS.RowCount - 2, ff.POS("항목14", True)).Text
+        If ff.fpS.RowCount >= 2 Then
+            ff.fpS.Cells(ff.fpS.RowCount - 1, ff.POS("항목14", True)).Text = ff.fpS.Cells(ff.fpS.RowCount - 2, ff.POS("항목14", True)).Text
+        End If
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
         ' When the 시트ROWOBTAIN setting is 0, the print form opens inside the main MDI window;
@@ -644,6 +647,7 @@ Public Class WOLGEYY
         Do While BOOLREAD
             If BOOLFIRST = True Then
                 myAMT = mydr("순금액")
+                myYM = util.drLEFT(mydr("YYMM"), 7)
                 BOOLFIRST = False
             End If
 
