@@ -269,10 +269,13 @@ Partial Public Class WONJANG
 
                     Catch ex As Exception
                         MsgBox(ex.Message)
+                        asde.Close()
+                        Me.Cursor = Cursors.Arrow
                         Return
                     End Try
 
                     ' Reader rows with a blank k용법코드 are ignored.
+                    Try
                     Do While drx.Read
 
                         k용법코드 = drx.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623282))
@@ -297,6 +300,12 @@ Partial Public Class WONJANG
 
                         End If
                     Loop
+                    Catch
+                        drx.Close()
+                        asde.Close()
+                        Me.Cursor = Cursors.Arrow
+                        Throw
+                    End Try
                     ' The reader must be closed before the same command runs again for the next
                     ' year.
                     drx.Close()
