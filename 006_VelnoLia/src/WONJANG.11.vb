@@ -292,6 +292,7 @@ Partial Public Class WONJANG
 		If asgjary1.Count = 0 Then
 			aser(False)
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
+			Exit Sub
 		End If
 		
 		' ArrayList.Sort compares the strings with the default comparer, which leaves entries
@@ -513,9 +514,9 @@ Partial Public Class WONJANG
 					asgjpart = CInt(util.drVAL(aby(15), True))
 					arwe = CDec(util.drVAL(aby(7), True))
 					
-					' IndexOf returns the first matching position, so the amount goes to the first
-					' column whose part equals this entry's part.
-					ascb = asgjpartary.IndexOf(asgjpart)
+					' The same combination of fields 6, 4, 5 and 15 is looked up in asgjary2, so the
+					' amount goes to the column built for this entry's combination.
+					ascb = asgjary2.IndexOf(aby(6) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625436) & aby(4) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625444) & aby(5) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625452) & aby(15))
 					' A new row starts when fields 1 and 3 change, or when the same key already
 					' has text in this group column; before moving on, the running total is
 					' written to the row being left. Example: same-key entries of 100 in group 0,
