@@ -99,7 +99,7 @@ Partial Public Class WONJANG
                     End If
                 End If
             End If
-            If bPf05 AndAlso ECod > 0 Then
+            If bPf05 Then
                 ' The gubn kind decides which columns supply the customers, slip flag, date,
                 ' customer and quantity.
                 If row("gubn") = config.xKIND.지외 Then
@@ -129,9 +129,6 @@ Partial Public Class WONJANG
                     cmd.Parameters.Clear() : cmd.Parameters.AddWithValue("?", yyyymm)
                     Try
                         reader = cmd.ExecuteReader()
-                    Catch ex
-                        MsgBox(ex.Message) : Return
-                    End Try
 
                     Do While reader.Read
                         ' Records with a blank 自免 are skipped before any field is read.
@@ -146,9 +143,14 @@ Partial Public Class WONJANG
                         ' This branch takes only records strictly before the row's month with
                         ' FIRST 2 or 4.
                         If Not found1 And str < yyyymm And util.ASCAN(New Integer() {2, 4}, cnt) > -1 Then
-                            asee = str : asef = NullToStr(reader("자免")) : aseg = TRA(NullToNum(reader("mKEY")), config.xxPICPR, ")")
+                            asee = str : asef = KSTR2(cnt, 0) : aseg = TRA(NullToNum(reader("mKEY")), config.xxPICPR, ")")
                         End If
                     Loop : reader.Close()
+                    Catch ex
+                        If reader IsNot Nothing Then reader.Close()
+                        asde.Close() : aser(False) : Cursor = Cursors.Arrow
+                        MsgBox(ex.Message) : Return
+                    End Try
 
                     ' The search stops at the first year that has filled both results, so older
                     ' years cannot override them. A year that completes only one result lets the
