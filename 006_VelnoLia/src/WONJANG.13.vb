@@ -129,6 +129,7 @@ Partial Public Class WONJANG
             If arl1.Count = 0 Then
                 aser(False)
                 Me.Cursor = Cursors.Arrow
+                Exit Sub
             End If
             ' Grouping below compares only neighbouring lines, so it relies on this ordinal string
             ' order.
@@ -206,6 +207,7 @@ Partial Public Class WONJANG
                 .Cells(0, ascl.pos("매출금액", True), .RowCount - 1, ascl.pos("매출금액", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
             End With
             '
+            fnt.Dispose()
             arwq = True
         End If
 
