@@ -128,15 +128,16 @@ Partial Public Class WONJANG
                 sBANK = drv("BANK").ToString.Trim
                 ' A blank bank field becomes "-".
                 sBANK = util.StrIF(sBANK.Length = 0, "-", sBANK)
-                목록.Add(util.NullToStr(ascy.DefaultView(n소속)("ONO")) & ". " & drv("NOC") & " " & s구분 & " " & drv("SANO") & " " & util.TRA(drv("BUSI"), config.xxPICEA, "", -1, -1).Trim & sBANK & drv("DAM") & " " & sNAM & "")
+                목록.Add(If(n소속 > -1, util.NullToStr(ascy.DefaultView(n소속)("ONO")), "") & ". " & drv("NOC") & " " & s구분 & " " & drv("SANO") & " " & util.TRA(drv("BUSI"), config.xxPICEA, "", -1, -1).Trim & sBANK & drv("DAM") & " " & sNAM & "")
             End If
             drv = Nothing
         Next
-        ' An empty list resets the cursor and calls aser(False), but execution continues, so the
-        ' window is still set up with no rows.
+        ' An empty list resets the cursor, calls aser(False) and leaves without setting up the
+        ' window.
         If 목록.Count = 0 Then
             aser(False)
             Me.Cursor = Cursors.Arrow
+            Exit Sub
         End If
         목록.Sort()
         ascl.Text = "거래처코드도우미리스트"
