@@ -206,7 +206,7 @@ Partial Public Class WONJANG
         Array.Sort(관리비목록)
         cb관리비.DataSource = 관리비목록
         ' Showing Items(0) requires at least one non-blank group.
-        cb관리비.Text = cb관리비.Items(0)
+        If 관리비목록.Length > 0 Then cb관리비.Text = cb관리비.Items(0)
 NEXTPROG:
     End Sub
 
