@@ -222,6 +222,8 @@ Partial Public Class WONJANG
                             asdr = asdc.ExecuteReader()
                         Catch ex As Exception
                             MsgBox(ex.Message)
+                            asde.Close()
+                            Cursor = System.Windows.Forms.Cursors.Arrow
                             Exit Sub
                         End Try
 
