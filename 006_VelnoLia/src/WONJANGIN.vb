@@ -118,7 +118,7 @@ Partial Public Class WONJANG
         X2 = util.HSCAN(ascl.spFIELD, "REQQT4") > -1
         X3 = util.HSCAN(ascl.spFIELD, "REQQT5") > -1
 
-        If X3 And util.ASCAN(New Integer() {1, 2, 3, 4, 14}, arvz) > 0 And rd개별처리.Checked Then
+        If X3 And util.ASCAN(New Integer() {1, 2, 3, 4, 14}, arvz) > -1 And rd개별처리.Checked Then
             sINQYY = CStr(arwu(asbz))
             nREQSQ = CInt(arxe(asbz))
             nINQNO = CInt(arxb(asbz))
@@ -317,9 +317,9 @@ Partial Public Class WONJANG
             ElseIf util.ASCAN(New Integer() {29}, arvz) > -1 Then
                 asdg = 0
                 asdi = 0
-                ' arwe is used as an index into config.GURARR only from 1 up to its length;
+                ' arwe is used as an index into config.GURARR only from 1 up to its last index;
                 ' otherwise the raw number is printed.
-                If arwe <= 0 Or arwe > config.GURARR.Length Then
+                If arwe <= 0 Or arwe >= config.GURARR.Length Then
                     asdz = "" & util.PSTR(arwe) & ""
                 Else
                     asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(arwe)), 6, 16), "", "") & ""
@@ -328,7 +328,7 @@ Partial Public Class WONJANG
             ElseIf util.ASCAN(New Integer() {30}, arvz) > -1 Then
                 asdg = 0
                 asdi = 0
-                If arwg <= 0 Or arwg > config.GURARR.Length Then
+                If arwg <= 0 Or arwg >= config.GURARR.Length Then
                     asdz = "" & util.PSTR(arwg) & ""
                 Else
                     asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(arwg)), 6, 16), "", "") & ""
@@ -408,9 +408,11 @@ Partial Public Class WONJANG
 
                         asfe(ascf, arvo, arvx, arvz, arvw, arwe, arwg, arwh, arwk, asdn, asdj, asdk, False)
                         nSumReqAmt = nSumReqAmt + asdj
-                        asbt = asbt + asdj
-                        asbm = asbm + asdj
-                        asbf = asbf + asdj
+                        If nCnt > 1 Then
+                            asbt = asbt + asdj
+                            asbm = asbm + asdj
+                            asbf = asbf + asdj
+                        End If
                         asfd()
                         ' When the next row is past the end or any key differs, asbz goes back to
                         ' the last row merged and that row is reloaded, so asbz is left on the
