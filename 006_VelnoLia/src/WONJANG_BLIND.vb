@@ -303,6 +303,7 @@ Public Class WONJANG_BLIND
             Exit Sub
         End If
         BC1.ShowDialog()
+        BC1.Dispose()
         Me.Close()
 
     End Sub
@@ -392,7 +393,7 @@ Public Class WONJANG_BLIND
             ADApt.Fill(Ds_전표합계)
 
             '전표상세 READ
-            SQL = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632460) & drLEFT(DTOC(dt1.Value, False, 0), 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632650) & mJunNo & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632882) & mDate & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632916)
+            SQL = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632460) & drLEFT(mDate, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632650) & mJunNo & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632882) & mDate & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3632916)
             ADApt = New OleDbDataAdapter(SQL, Conn)
             Ds_전표상세 = New DataTable
             ADApt.Fill(Ds_전표상세)
