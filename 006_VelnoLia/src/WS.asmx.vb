@@ -83,6 +83,7 @@ Partial Public Class WS_TioSeek
         drWeb.Conn = New System.Data.OleDb.OleDbConnection(drWeb.ConnStr)
         drWeb.ParamConn = drWeb.Conn
         drWeb.Conn.Open()
+        Try
         drWeb.GEJONG_READ(drWeb.Conn)
 
         Temp = drWeb.ini.F공통처리초기화읽기(drWeb)
@@ -150,6 +151,9 @@ Partial Public Class WS_TioSeek
         End If
 
         Return dt사업장
+        Finally
+            drWeb.Conn.Close()
+        End Try
     End Function
     <WebMethod()> _
     Public Function dtMultiSaup(ByVal key As String) As DataTable
@@ -204,6 +208,7 @@ Partial Public Class WS_TioSeek
         drWeb.Conn = New System.Data.OleDb.OleDbConnection(drWeb.ConnStr)
         drWeb.ParamConn = drWeb.Conn
         drWeb.Conn.Open()
+        Try
         drWeb.GEJONG_READ(drWeb.Conn)
 
         Temp = drWeb.ini.F공통처리초기화읽기(drWeb)
@@ -295,6 +300,9 @@ Partial Public Class WS_TioSeek
 
 
         Return dt사업장
+        Finally
+            drWeb.Conn.Close()
+        End Try
     End Function
 
 End Class
