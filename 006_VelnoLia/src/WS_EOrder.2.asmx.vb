@@ -78,11 +78,12 @@ Partial Public Class WS_EOrder
         If cBuffer <> "" Then
             dr = dtReturn.NewRow()
             dr("요양기관명") = "ERROR"
-            dr("인금") = ""
+            dr("인금") = 0
             dr("요양기관정보사용서") = cBuffer
             dr("의료급여정보사용서") = ""
             dr("암등록통계사용서") = ""
             dtReturn.Rows.Add(dr)
+            asii.Conn.Close()
             Return dtReturn
         End If
 
@@ -173,12 +174,12 @@ Partial Public Class WS_EOrder
             ' code.
             cmd.CommandText = "INSERT INTO " + cBrID + " SELECT BASEKIHO_CD_ORACLE,NAME,'Y','', " & _
                                 IIf(cBrID = "RBCODE", 18, 127) & " FROM BASEKIHO_CD_ORACLE WHERE IF_YN='Y' AND NAME like '%암등록통계사용서%' "
-            ' A failed insert is only shown by MsgBox. The method goes on, and the SELECT that
+            ' A failed insert is only written to the trace output. The method goes on, and the SELECT that
             ' follows decides whether a row is added.
             Try
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-                MsgBox(ex.Message)
+                System.Diagnostics.Trace.WriteLine(ex.ToString())
             End Try
             cmd.CommandText = "SELECT CODE,NAME FROM " + cBrID + " WHERE IF_YN='Y' and NAME like '%암등록통계사용서%'"
             rdata = cmd.ExecuteReader()
@@ -221,7 +222,7 @@ Partial Public Class WS_EOrder
             Try
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-                MsgBox(ex.Message)
+                System.Diagnostics.Trace.WriteLine(ex.ToString())
             End Try
             cmd.CommandText = "SELECT CODE,NAME FROM " + cBrID + " WHERE IF_YN='Y' and NAME like '%만성질환자등록통계%'"
             rdata = cmd.ExecuteReader()
