@@ -55,6 +55,7 @@ Partial Public Class WS_EOrder
         ' with no error text.
         MESSAGE = asii.ini.F공통처리초기화읽기(asii)
         If MESSAGE <> "" Then
+            asii.Conn.Close()
             Return dt
         End If
 
@@ -100,10 +101,13 @@ Partial Public Class WS_EOrder
         Catch ex As Exception
             ' When the open or the query fails, the caller gets the raw EAQNA table as it stands,
             ' not the BBS000D shape built below.
+            cn.Close()
+            asii.Conn.Close()
             Return dt
         End Try
 
         cn.Close()
+        asii.Conn.Close()
 
         ' Builds a fixed shape of twelve string columns, so clients see the same layout whatever
         ' the QNA columns are.
@@ -227,6 +231,7 @@ Partial Public Class WS_EOrder
 
         MESSAGE = asii.ini.F공통처리초기화읽기(asii)
         If MESSAGE <> "" Then
+            asii.Conn.Close()
             Return dt
         End If
 
@@ -249,6 +254,8 @@ Partial Public Class WS_EOrder
             dt.TableName = "EAQNA"
 
         Catch ex As Exception
+            cn.Close()
+            asii.Conn.Close()
             Return dt
         End Try
 
@@ -280,11 +287,14 @@ Partial Public Class WS_EOrder
                 dt.TableName = "EALASTQNA"
 
             Catch ex As Exception
+                cn.Close()
+                asii.Conn.Close()
                 Return dt
             End Try
         End If
 
         cn.Close()
+        asii.Conn.Close()
 
         dtBBS = New DataTable
         dtBBS = New DataTable
@@ -408,6 +418,7 @@ Partial Public Class WS_EOrder
         MESSAGE = asii.ini.F공통처리초기화읽기(asii)
 
         If MESSAGE <> "" Then
+            asii.Conn.Close()
             Return MESSAGE
         End If
 
