@@ -182,6 +182,8 @@ Partial Public Class WS_EOrder
             End If
         Catch ex As Exception
             Return Q + "에러" + ex.Message
+        Finally
+            oB.Conn.Close()
         End Try
         Return "저장처리완료_IDX" + CStr(iRtn)
     End Function
