@@ -191,21 +191,22 @@ Partial Public Class WS_EOrder
         asii.Conn = New Data.OleDb.OleDbConnection(asii.ConnStr)
         asii.Conn.Open()
 
+        Try
         ERRMSG = asii.ini.F공통처리초기화읽기(asii)
         If ERRMSG <> "" Then
 
             row = dt1.NewRow
             row(0) = ""
-            row(1) = ""
-            row(2) = ""
-            row(3) = ""
-            row(4) = ""
-            row(5) = ""
-            row(6) = ""
-            row(7) = "사용권한오류"
-            row(8) = ""
-            row(9) = ""
-            row(10) = ""
+            row(1) = "사용권한오류"
+            row(2) = 0
+            row(3) = 0
+            row(4) = 0
+            row(5) = 0
+            row(6) = 0
+            row(7) = 0
+            row(8) = 0
+            row(9) = 0
+            row(10) = 0
             dt1.Rows.Add(row)
 
         Else
@@ -217,16 +218,16 @@ Partial Public Class WS_EOrder
 
                 row = dt1.NewRow
                 row(0) = ""
-                row(1) = ""
-                row(2) = ""
-                row(3) = ""
-                row(4) = ""
-                row(5) = ""
-                row(6) = ""
-                row(7) = "사용권한오류"
-                row(8) = ""
-                row(9) = ""
-                row(10) = ""
+                row(1) = "사용권한오류"
+                row(2) = 0
+                row(3) = 0
+                row(4) = 0
+                row(5) = 0
+                row(6) = 0
+                row(7) = 0
+                row(8) = 0
+                row(9) = 0
+                row(10) = 0
                 dt1.Rows.Add(row)
             Else
                 Dim rdt As DataTable = ItemUT.F품목검색문자열(asii, asii.cfgFITEMCODE _
@@ -322,6 +323,9 @@ Partial Public Class WS_EOrder
             End If
 
         End If
+        Finally
+            asii.Conn.Close()
+        End Try
         Return dt1
     End Function
 
