@@ -52,14 +52,15 @@ Partial Public Class WS_EOrder
 
 
         strMsg = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If strMsg <> "" Then
             Return dt
         End If
 
         Dim NewConnection As New OleDb.OleDbConnection(config.HostConnStr)
 
-        sql_byte = System.Text.Encoding.Default.GetBytes(sql)
-        Dim sql_64 As String = Convert.ToBase64String(sql_byte)
+        sql_byte = Convert.FromBase64String(sql)
+        Dim sql_64 As String = System.Text.Encoding.UTF8.GetString(sql_byte)
         adapter = New OleDb.OleDbDataAdapter(sql_64, NewConnection)
 
         dt.TableName = "Jojika"
@@ -68,7 +69,7 @@ Partial Public Class WS_EOrder
         Try
             adapter.Fill(dt)
         Catch ex As Exception
-
+            Throw
         End Try
 
         For t As Integer = 0 To dt.Columns.Count - 1
@@ -133,6 +134,7 @@ Partial Public Class WS_EOrder
 
 
         strMsg = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If strMsg <> "" Then
             Return dt
         End If
@@ -197,6 +199,7 @@ Partial Public Class WS_EOrder
             Return dt
         End If
 
+        asii.ConnStr = strDateBaseDir
         asii.xID = xID
         asii.xPASSWORD = xPASSWORD
 
@@ -206,6 +209,7 @@ Partial Public Class WS_EOrder
 
 
         strMsg = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If strMsg <> "" Then
             Return dt
         End If
@@ -221,7 +225,7 @@ Partial Public Class WS_EOrder
         Try
             adapter.Fill(dt)
         Catch ex As Exception
-
+            Throw
         End Try
 
 
@@ -260,6 +264,7 @@ Partial Public Class WS_EOrder
 
 
         strMsg = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If strMsg <> "" Then
             Return strMsg
         End If
@@ -328,6 +333,7 @@ Partial Public Class WS_EOrder
 
 
         strMsg = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If strMsg <> "" Then
             Return strMsg
         End If
@@ -369,6 +375,8 @@ Partial Public Class WS_EOrder
         Catch ex As Exception
             Dim RRR As String = "실패 생성:" & ex.Message
             Return RRR
+        Finally
+            NewConnection.Close()
         End Try
 
         Try
@@ -388,7 +396,7 @@ Partial Public Class WS_EOrder
 
             If Dt.Rows.Count > 0 Then
 
-                dr_signresult = Dt.Rows(0).Item("결재결과")
+                dr_signresult = util.NullToStr(Dt.Rows(0).Item("결재결과"))
 
                 Dim T_반출자 As String
                 Dim T_전자결제 As String
@@ -411,7 +419,7 @@ Partial Public Class WS_EOrder
             End If
 
         Catch ex As Exception
-
+            Return "실패 생성:" & ex.Message
         End Try
 
         Return "권한번호:" & P1 & P2 & P3 & PHONE
@@ -461,6 +469,7 @@ Partial Public Class WS_EOrder
 
 
         strMsg = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If strMsg <> "" Then
             Return strMsg
         End If
