@@ -206,6 +206,7 @@ Public Function HelloWorld() As String
         sUSER = WS.UserKeyConStr_With_Log(sTK, sD, xID, sPWD, StrIF(urino = 0, "eorder.Eorder_Add2_거래처", "eorder.Eorder_Add2_거래처 Insert"))
         ' Errors come back as text starting with errLEAD and are returned to the caller unchanged.
         If drLEFT(sUSER, 5) = errLEAD Then Return sUSER
+        Try
         DW = New Dr_Web
         With DW
             .ConnStr = sUSER : .xID = xID : .xPASSWORD = sPWD
@@ -279,6 +280,9 @@ Public Function HelloWorld() As String
             Return "MS-ACCESS DB 업데이트 오류 : " & ex.Message
         End Try
         Return "정상처리"
+        Finally
+            If DW IsNot Nothing AndAlso DW.Conn IsNot Nothing Then DW.Conn.Dispose()
+        End Try
     End Function
 
     <WebMethod()> _
@@ -309,6 +313,7 @@ Public Function ItemAdd(ByVal key As String) As String
         WS = New WS_EOrder
         sUSER = WS.UserKeyConStr_With_Log(sTK, sD, xID, sPWD, StrIF(urino = 0, "eorder.Eorder_Add2_DB", "eorder.Eorder_Add2_DB Insert"))
         If drLEFT(sUSER, 5) = errLEAD Then Return sUSER
+        Try
         DW = New Dr_Web
         With DW
             .ConnStr = sUSER : .xID = xID : .xPASSWORD = sPWD
@@ -408,6 +413,9 @@ Public Function ItemAdd(ByVal key As String) As String
             Return "MS-ACCESS DB 업데이트 오류 : " & ex.Message
         End Try
         Return "정상처리"
+        Finally
+            If DW IsNot Nothing AndAlso DW.Conn IsNot Nothing Then DW.Conn.Dispose()
+        End Try
     End Function
 
 End Class
