@@ -43,7 +43,7 @@ Partial Public Class WS_EOrder
         asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
         asii.Conn.Open()
         MSG = asii.ini.F공통처리초기화읽기(asii)
-        If Not MSG = "" Then Return MSG
+        If Not MSG = "" Then asii.Conn.Close() : Return MSG
 
         Dim Key As String = "&P1=" & P1 + "&P2=" & P2 + "&P3=" & P3 + "&P4=" & P4 + "&P5=" & P5 + "&P6=" & P6 + "&P7=" & P7 + "&CUST=" & CUST
 
@@ -71,7 +71,7 @@ Partial Public Class WS_EOrder
         cUPDATE = ""
         Try
 
-            cUPDATE = "SELECT 거래처.NO FROM 거래처 WHERE 거래처.NO = ?"
+            cUPDATE = "SELECT 거래처.NO, 거래처.비상전화, 거래처.비상전화1, 거래처.비상전화2, 거래처.직원, 거래처.처리메모No FROM 거래처 WHERE 거래처.NO = ?"
             Dim da00 As New OleDbDataAdapter(cUPDATE, connSocket)
             da00.SelectCommand.Parameters.AddWithValue("@NO", csKEY)
             Dim cm00 As New OleDbCommandBuilder(da00)
@@ -93,6 +93,7 @@ Partial Public Class WS_EOrder
                 da00.Update(dt00)
             End If
         Catch ex As Exception
+            asii.Conn.Close()
             Return "ERROR" + ex.Message
 
         End Try
@@ -116,6 +117,7 @@ Partial Public Class WS_EOrder
                 asii.cfg영업고정코드 = dt사원.Rows(0).Item("NO")
             End If
         Catch ex As Exception
+            asii.Conn.Close()
             Return "ERROR 사원찾기 " + Key + " 사원 찾기" + "<br>" + ex.Message
         End Try
 
@@ -123,6 +125,7 @@ Partial Public Class WS_EOrder
             Try
                 청취코드 = F신규번호(asii, DTOC(Now, False, 0))
             Catch ex As Exception
+                asii.Conn.Close()
                 Return "ERROR 청취코드 " + Key + " 신규번호" + "<br>" + ex.Message
             End Try
 
@@ -173,6 +176,7 @@ Partial Public Class WS_EOrder
             End Try
         End If
 
+        asii.Conn.Close()
         PermitVIP = "성공" + Key
     End Function
 
@@ -200,6 +204,7 @@ Partial Public Class WS_EOrder
         asii.Conn.Open()
         ErrMsg = asii.ini.F공통처리초기화읽기(asii)
 
+        asii.Conn.Close()
         If Not ErrMsg = "" Then Return ErrMsg
 
 
@@ -242,7 +247,7 @@ Partial Public Class WS_EOrder
         asii.Conn.Open()
         ErrMsg = asii.ini.F공통처리초기화읽기(asii)
 
-        If Not ErrMsg = "" Then Return ErrMsg
+        If Not ErrMsg = "" Then asii.Conn.Close() : Return ErrMsg
 
 
         cmd = asii.Conn.CreateCommand()
