@@ -90,8 +90,10 @@ Public Class WS_IL91
             Return rtn
         End If
         Try
-            F전표보호("", 0, True)
+            rtn = F전표보호("", 0, True)
+            If rtn <> "" Then Return rtn
         Catch ex As Exception
+            Return ex.Message
         End Try
         Return "본사전표 분류이동완료"
     End Function
@@ -256,10 +258,11 @@ Public Class WS_IL91
         Else
             mResult = UpdateLotRows(con)
         End If
-        SaveConfirmRecord(con)
         If util.drLEFT(mResult, 5) = Msg_conn_error Then
             Return mResult
         End If
+        mResult = SaveConfirmRecord(con)
+        If mResult <> "" Then Return mResult
         Return "전표번호 : " + mSlipNo.ToString()
     End Function
 
@@ -324,7 +327,7 @@ Public Class WS_IL91
                     mCommand.ExecuteNonQuery()
                     If autoKey > 0 Then
                         Using updCommand As OleDbCommand = p_Conn.CreateCommand()
-                            updCommand.CommandText = "UPDATE 금액변환계산서2008 SET 사원번호 = ?,부서코드 = ?,단가 = " & mQty & ",단위수량 = " & mQty & ",계산서번호 = " & mAmount & ",참조전표번호 = " & autoKey
+                            updCommand.CommandText = "UPDATE 금액변환계산서2008 SET 사원번호 = ?,부서코드 = ?,단가 = " & mQty & ",단위수량 = " & mQty & ",계산서번호 = " & mAmount & " WHERE 참조전표번호 = " & autoKey
                             updCommand.Parameters.AddWithValue("사원번호", mSlipDate)
                             updCommand.Parameters.AddWithValue("부서코드", mRemark)
                             updCommand.ExecuteNonQuery()
@@ -340,7 +343,9 @@ Public Class WS_IL91
                 mPrevConfirmNo = mReader.Item(0)
                 mPrevConfirmData = util.NullToStr(mReader.Item("전표번호"))
             End If
+            mReader.Close()
         Catch ex As Exception
+            If mReader IsNot Nothing AndAlso Not mReader.IsClosed Then mReader.Close()
             errText = "FUNC_ERROR!," & ex.Message
             Return errText
         End Try
@@ -496,7 +501,7 @@ Public Class WS_IL91
         AndAlso mPaymentKeys.Length > 0 Then
 
             Dim xDataAdapter As OleDbDataAdapter
-            xDataAdapter = New OleDbDataAdapter("SELECT 일련번호, 거래처코드 FROM NOTED2013 WHERE 참조일자 = ? AND 구분번호 = ? ORDER BY SORT", oDr.Conn)
+            xDataAdapter = New OleDbDataAdapter("SELECT 일련번호, 거래처코드, [TimeStamp] FROM NOTED2013 WHERE 참조일자 = ? AND 구분번호 = ? ORDER BY SORT", oDr.Conn)
             xDataAdapter.SelectCommand.Parameters.AddWithValue("참조일자", divGumSooS)
             xDataAdapter.SelectCommand.Parameters.AddWithValue("구분번호", sIL91)
             Dim xDataTable As New DataTable
@@ -627,12 +632,13 @@ Public Class WS_IL91
         Else
             commandLine = Msg_UPDATE & divGumSooS & Msg_수정전표번호
             If mDistCode > 0 And (mSlipType = 22 Or mSlipType = 23) Then
-                commandLine = commandLine & " AND 전표번호 <> " & mSlipDate & " AND " & mSlipNo & mCustCode & mDistCode
+                commandLine = commandLine & " AND 전표번호 <> ? AND " & mSlipNo & mCustCode & mDistCode
             Else
-                commandLine = commandLine & " AND 전표번호 <> " & mSlipDate & " AND " & mSlipNo & mCustCode
+                commandLine = commandLine & " AND 전표번호 <> ? AND " & mSlipNo & mCustCode
             End If
 
             mAdapter = New OleDbDataAdapter(commandLine, oDr.Conn)
+            mAdapter.SelectCommand.Parameters.AddWithValue("전표번호", mSlipDate)
             ds = New DataTable
             mAdapter.Fill(ds)
             For i = 0 To ds.Rows.Count - 1
@@ -1105,4 +1111,11 @@ Public Class WS_IL91
         End Try
         Return ""
     End Function
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso oDr.Conn IsNot Nothing Then
+            oDr.Conn.Close()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 End Class
