@@ -95,11 +95,16 @@ ok:
 
                 al = New ArrayList
                 Try
-                    ' Takes every file whose name starts with the trimmed part number. Part A12
-                    ' finds A12.jpg and A12-2.png, and also A120.jpg. Sorting by full path orders
+                    ' Takes every file whose name is the trimmed part number, or continues it with
+                    ' a character that is not a letter or digit. Part A12 finds A12.jpg and
+                    ' A12-2.png, but not A120.jpg. Sorting by full path orders
                     ' them by name, and an error keeps whatever was already collected.
                     For Each item In dirs.GetFiles(sPhotoName.Trim + "*.*")
-                        al.Add(item.FullName)
+                        Dim sKey As String = sPhotoName.Trim
+                        Dim sBase As String = System.IO.Path.GetFileNameWithoutExtension(item.Name)
+                        If sBase.StartsWith(sKey, StringComparison.OrdinalIgnoreCase) AndAlso (sBase.Length = sKey.Length OrElse Not Char.IsLetterOrDigit(sBase(sKey.Length))) Then
+                            al.Add(item.FullName)
+                        End If
                     Next
                     al.Sort()
                 Catch ex As Exception
