@@ -113,8 +113,8 @@ Partial Public Class WS_ITEM
 
       t = ""
       t += STRZERO(cb검색.SelectedIndex, 2)
-      If asoh <> t Then
-         cfg("WS_ITEM.검색조건", t)
+      If cfgRead("WS_ITEM.필드검색") <> t Then
+         cfg("WS_ITEM.필드검색", t)
       End If
 
 
@@ -301,11 +301,9 @@ Partial Public Class WS_ITEM
          ck정렬연동.Enabled = False : ck정렬연동.Checked = False
       End If
 
-      asoh = cfgRead("WS_ITEM.검색조건")
-
       Dim selIDX As Int32
 
-      selIDX = drVAL(SUBS(asoh, 1, 2))
+      selIDX = drVAL(SUBS(cfgRead("WS_ITEM.필드검색"), 1, 2))
       ' The first two chars of the search setting give the search field. Values of 10 or more are
       ' divided by 10: "02" selects index 2, "10" gives 1.
       selIDX = IntIF(selIDX >= 10, selIDX / 10, selIDX)
