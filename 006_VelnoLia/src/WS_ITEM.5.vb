@@ -650,8 +650,8 @@ obj설정_CONTINUE:
             Me.선택항목_다시읽기()
 
             ' The sort uses three ascending keys on columns 3, 4 and 5. A config value of 2
-            ' adds column 6, and 3 adds columns 6 and 7; any other value leaves the last two
-            ' slots of asort unset.
+            ' adds column 6, and 3 adds columns 6 and 7; any other value sorts on the first
+            ' three columns only.
             If util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682522), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682546)) > 0 Then
                 Dim asort(4) As FarPoint.Win.Spread.SortInfo
                 asort(0) = New FarPoint.Win.Spread.SortInfo(3, True, System.Collections.Comparer.Default)
@@ -659,10 +659,13 @@ obj설정_CONTINUE:
                 asort(2) = New FarPoint.Win.Spread.SortInfo(5, True, System.Collections.Comparer.Default)
                 Dim col정렬수 As Decimal = util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682552), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682576))
                 If col정렬수 = 2 Then
+                    ReDim Preserve asort(3)
                     asort(3) = New FarPoint.Win.Spread.SortInfo(6, True, System.Collections.Comparer.Default)
                 ElseIf col정렬수 = 3 Then
                     asort(3) = New FarPoint.Win.Spread.SortInfo(6, True, System.Collections.Comparer.Default)
                     asort(4) = New FarPoint.Win.Spread.SortInfo(7, True, System.Collections.Comparer.Default)
+                Else
+                    ReDim Preserve asort(2)
                 End If
                 Me.lstItem.SortRows(0, Me.lstItem.RowCount, asort)
             End If
