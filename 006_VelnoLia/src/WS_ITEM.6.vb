@@ -307,7 +307,8 @@ Partial Public Class WS_ITEM
                 F작업로그기록(ConnDB, tb대분류명추가.Text, "분류테이블", False, "", 0, "추가")
 
             Catch ex As Exception
-
+                MsgBox(ex.Message)
+                Exit Sub
             Finally
                 ConnDB.Close()
             End Try
