@@ -132,11 +132,12 @@ Partial Public Class WS_ITEM
 
 
     Private Sub WS_ITEM_재고_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목연간거래현황.Click
+        If lstItem.RowCount > 0 Then Now품목코드 = CInt(lstItem.Cells(lstItem.ActiveRowIndex, asot.pos("품목코드", True, True)).Value) Else Now품목코드 = 0
+        If Now품목코드 = 0 Then MsgBox("품목을 선택하세요") : Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
         Dim fm As New ItemGt4
-        ' Now품목코드 is passed as it stands, holding whatever the last handler set. The active row is
-        ' not re-read here.
+        ' Now품목코드 is read from the active row before it is passed.
         fm.c코드 = Now품목코드
         fm.ShowDialog()
 
