@@ -147,7 +147,7 @@ Partial Public Class WS_TioSeek
                     'g레이드X 20160718
                     Cfps.Cells(mSel, C_DVAT).Text = mWeb.TRG(vVAT, mWeb.xxPICVAT, True).TrimStart()
                 End If
-            ElseIf ASCAN({10, 15, 27}, mMode) > -1 Then
+            ElseIf ASCAN({10, 15, 27}, mKind) > -1 Then
                 'g레이드X 20160718
                 Cfps.Cells(mSel, C_DEA).Text = mWeb.TRA(vEa, mWeb.xxPICEA, True).TrimStart()
                 Cfps.Cells(mSel, C_DPR).Text = mWeb.TRA(vPRICE, mWeb.xxPICPR, True).TrimStart()
@@ -186,7 +186,7 @@ Partial Public Class WS_TioSeek
     ''' CInt rounds half to even, so an edge at 10.5 is drawn at 10 and one at 11.5 at 12.
     ''' </summary>
     Private Sub DrawBox(ByVal g As Graphics, ByVal linePen As Pen, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal h As Single)
-        g.DrawRectangle(Me.mLinePen, CInt(x), CInt(y), CInt(w), CInt(h))
+        g.DrawRectangle(linePen, CInt(x), CInt(y), CInt(w), CInt(h))
     End Sub
 
     '가로
@@ -205,7 +205,7 @@ Partial Public Class WS_TioSeek
 
 
     ''' <summary>
-    ''' DrawBox draws every rectangle with this pen.
+    ''' A pen that callers may pass to DrawBox.
     ''' </summary>
     Private mLinePen As System.Drawing.Pen
     ''' <summary>
