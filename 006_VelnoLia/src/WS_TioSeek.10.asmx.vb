@@ -78,7 +78,7 @@ Partial Public Class WS_TioSeek
                     Case 2
                         sDATE1 = sDATE1 + util.STRZERO(dDATE.Month, 2) + "월"
                     Case 3
-                        sDATE1 = sDATE1 + "년"
+                        ' The year alone, as the other screens print setting 3.
                     Case Else
                         sDATE1 = sDATE1 + util.STRZERO(dDATE.Month, 2) + "월" + util.STRZERO(dDATE.Day, 2) + "일" + util.YOIL(dDATE, False) + "요일"
                 End Select
@@ -143,7 +143,7 @@ Partial Public Class WS_TioSeek
                         Case 2
                             sDATE1 = sDATE1 + util.STRZERO(dDATE.Month, 2) + "월"
                         Case 3
-                            sDATE1 = sDATE1 + "년"
+                            ' The year alone, as the other screens print setting 3.
                         Case Else
                             sDATE1 = sDATE1 + util.STRZERO(dDATE.Month, 2) + "월" + util.STRZERO(dDATE.Day, 2) + "일" + util.YOIL(dDATE, False) + "요일"
                     End Select
