@@ -144,7 +144,7 @@ Partial Public Class WS_TioSeek
                     End If
                 Case "영문품명"
                     If l품목코드 > 0 Then
-                        s품목 += "|"c + util.drSTR(CDec(ItemUT.ItemReadFast(oWeb.Conn, RCV영문품명, l품목코드, False, False)), nLen)
+                        s품목 += "|"c + util.prtASPACE(CStr(ItemUT.ItemReadFast(oWeb.Conn, RCV영문품명, l품목코드, False, False)), nLen)
                     Else
                         s품목 += "|"c + util.SPACE(nLen)
                     End If
