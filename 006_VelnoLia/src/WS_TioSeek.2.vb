@@ -25,7 +25,7 @@ Partial Public Class WS_TioSeek
                 sql = "SELECT ES.JUNPY AS 전표일자, ES.JUNNO AS 행번, ES.AMT1 AS 발행금액, ES.DATE1 AS 만도래일, ES.CODE8 AS 분류, ES.CODE2 AS 전표구분 " & _
                       "FROM ESJUNP" & util.cYY(iMaxyear) & " ES LEFT OUTER JOIN CSCUST CS ON ES.CUST=CS.CODE " & _
                       "WHERE ES.CUST=" & PCUST & "  AND ES.CUST2=" & PCUST & _
-                      " ORDER BY ES.JUNPY, ES.JUNNO"
+                      " ORDER BY ES.JUNPY DESC, ES.JUNNO DESC"
                 OLEAdapter = New OleDb.OleDbDataAdapter(sql, aszq.Conn)
                 dt = New DataTable
                 OLEAdapter.Fill(dt)
@@ -77,7 +77,7 @@ ExitHandler:
 
         sqlJunp = "SELECT JUNPY AS 전표일자, JUNNO AS 행번, CUST AS 거래처,CUST2 AS 업소거래처, JUN4 AS 분류, BAL1US AS 수금금액, BAL2US AS 이번잔액,  " & _
                   "  BAL1VAT AS 수금부가세, BAL2VAT AS 이번잔액부가세 " & _
-                  "FROM ESJUNP" & junpYY & " WHERE CUST=" & PCUST & " OR CUST2=" & PCUST & " " & _
+                  "FROM ESJUNP" & junpYY & " WHERE (CUST=" & PCUST & " OR CUST2=" & PCUST & ") AND JUNPY >= ? " & _
                   "UNION ALL " & _
                   "SELECT JUNPY AS 전표일자, JUNNO AS 행번, CUST AS 거래처,CUST2 AS 업소거래처, JUN4 AS 분류, BAL1US AS 수금금액, BAL2US AS 이번잔액,  " & _
                   "  BAL1VAT AS 수금부가세, BAL2VAT AS 이번잔액부가세 " & _
@@ -85,6 +85,7 @@ ExitHandler:
                   "ORDER BY 전표일자, 행번"
 
         OLEAdapter = New OleDb.OleDbDataAdapter(sqlJunp, aszq.Conn)
+        OLEAdapter.SelectCommand.Parameters.AddWithValue("@FROMDATE0", util.drLEFT(PDATE, 5))
         OLEAdapter.SelectCommand.Parameters.AddWithValue("@FROMDATE", util.drLEFT(PDATE, 5))
         OLEAdapter.SelectCommand.Parameters.AddWithValue("@TODATE", PDATE)
         dt = New DataTable
@@ -228,6 +229,7 @@ ExitHandler:
 
         conn = New OleDb.OleDbConnection(config.LMSConnStr)
         conn.Open()
+        Try
 
         sel = conn.CreateCommand
         sel.Parameters.Add("@SSENDTIME", OleDb.OleDbType.Date, 60)
@@ -268,7 +270,9 @@ ExitHandler:
 
             sel.ExecuteNonQuery()
         Loop Until i >= list.Count
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
         Return "성공적으로 전송완료하였습니다."
     End Function
