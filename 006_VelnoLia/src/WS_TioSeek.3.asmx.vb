@@ -80,6 +80,7 @@ Partial Public Class WS_TioSeek
         ' The connection is opened here, so the reads below and the recording and sending
         ' calls all use this one open connection.
         wsEnv.Conn.Open()
+        Try
 
         wsEnv.GEJONG_READ(wsEnv.Conn)
         ErrMsg = wsEnv.ini.F공통처리초기화읽기(wsEnv)
@@ -118,9 +119,9 @@ Partial Public Class WS_TioSeek
         '//거래처메일주소는 사이즈제한을 빼야한다.
         s담당자메일주소 = arr(3)
 
-        ' Stops unless the main supplier's business number and the counterparty trade name are
-        ' each at least 12 characters after trimming.
-        If sv공급자대체(wsEnv, "사업자번호", "", "", False, 0).Trim.Length < 12 Or s거래처상호.Trim.Length < 12 Then
+        ' Stops unless the main supplier's business number is at least 12 characters after
+        ' trimming and the counterparty trade name is non-empty.
+        If sv공급자대체(wsEnv, "사업자번호", "", "", False, 0).Trim.Length < 12 Or s거래처상호.Trim.Length = 0 Then
             Return "공급자주소가 없습니다. " & vbCrLf
         End If
 
@@ -443,7 +444,7 @@ Partial Public Class WS_TioSeek
         End If
 
         ' The totals are rebuilt from slot columns 금액1 to 금액4 and 세액1 to 세액4 of the output
-        ' row. Example: 100000 and 10000 give 최종금액 110000.
+        ' row, plus the summary columns 금액D and 세액D. Example: 100000 and 10000 give 최종금액 110000.
         sv거래처전체금액 = 0 : sv거래처전체금액_세액 = 0
         For xi = 1 To 4
             금액 = drVAL(vbGrdB.Cells(br, vbGrdB.Pos("금액" & PSTR(xi))).Text, True)
@@ -451,6 +452,8 @@ Partial Public Class WS_TioSeek
             sv거래처전체금액 += 금액
             sv거래처전체금액_세액 += 세액
         Next
+        sv거래처전체금액 += drVAL(vbGrdB.Cells(br, vbGrdB.Pos("금액D")).Text, True)
+        sv거래처전체금액_세액 += drVAL(vbGrdB.Cells(br, vbGrdB.Pos("세액D")).Text, True)
         vbGrdB.Cells(br, vbGrdB.Pos("금액")).Text = wsEnv.TRG(sv거래처전체금액, wsEnv.xxPICGUM)
         vbGrdB.Cells(br, vbGrdB.Pos("세액")).Text = wsEnv.TRG(sv거래처전체금액_세액, wsEnv.xxPICGUM)
         vbGrdB.Cells(br, vbGrdB.Pos("최종금액")).Text = wsEnv.TRG(sv거래처전체금액 + sv거래처전체금액_세액, wsEnv.xxPICGUM)
@@ -601,5 +604,8 @@ Partial Public Class WS_TioSeek
             End Select
         End If
 
+        Finally
+            wsEnv.Conn.Close()
+        End Try
     End Function
 End Class
