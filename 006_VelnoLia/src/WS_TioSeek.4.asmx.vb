@@ -51,9 +51,10 @@ Partial Public Class WS_TioSeek
 
         drDB.ConnStr = ConnStr
         drDB.xID = sID : drDB.xPASSWORD = sPWD
-        ' The client connection is opened here and stays open, because GEJONG_READ, the ini read,
-        ' LoadCfg and the later queries all use drDB.Conn.
+        ' The client connection is opened here and stays open until the method ends, because
+        ' GEJONG_READ, the ini read, LoadCfg and the later queries all use drDB.Conn.
         drDB.ini = New Dr_ini_Web : drDB.Conn = New OleDbConnection(drDB.ConnStr) : drDB.ParamConn = drDB.Conn : drDB.Conn.Open()
+        Try
         Call drDB.GEJONG_READ(drDB.Conn)
         '초기화 설정값이 없는 경우 처리
         sERR = drDB.ini.F공통처리초기화읽기(drDB)
@@ -139,7 +140,7 @@ Partial Public Class WS_TioSeek
             drSelect = drt.Rows(0)
             Dim sTax신고마감일 As String = NullToStr(drt.Rows(0).Item("전자세금종료일"))
             Dim sBill계산서마감일 As String = NullToStr(drt.Rows(0).Item("전자계산서종료일"))
-            Dim s마감구분 As String = CStr(drt.Rows(0).Item("마감구분코드"))
+            Dim s마감구분 As String = NullToStr(drt.Rows(0).Item("마감구분코드"))
             ' Only the first character of the closing code decides the branch. For example, "1X"
             ' gives 1 (issue closed) and "0" gives 0 (year closed). Any other value falls through
             ' to the rows after this block.
@@ -256,10 +257,17 @@ Partial Public Class WS_TioSeek
         End If
         Dim dt19 As DataTable
         dt19 = New DataTable
-        ' The export row is read on the client connection, and row 0 is taken without a count
-        ' check, so a row for this month must exist.
+        ' The export row is read on the client connection. When no row exists for this month, the
+        ' call ends with a message row.
         da = New OleDbDataAdapter("SELECT * FROM 계산서Export TG " & " Where 전표일자 = " & st작성일자월, drDB.Conn)
         da.Fill(dt19)
+        If dt19.Rows.Count = 0 Then
+            drSSRow = drSS.NewRow
+            drSSRow.Item("구분") = DTOC4(Today, False)
+            drSSRow.Item("내용") = "계산서 전송자료가 없습니다."
+            drSS.Rows.Add(drSSRow)
+            Return drSS
+        End If
         Dim drDBRow As DataRow
         drDBRow = dt19.Rows(0)
 
@@ -415,6 +423,9 @@ Partial Public Class WS_TioSeek
 
         Return drSS
 
+        Finally
+            drDB.Conn.Close()
+        End Try
     End Function
 
 
