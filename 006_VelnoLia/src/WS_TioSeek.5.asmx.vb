@@ -38,9 +38,9 @@ Partial Public Class WS_TioSeek
 
         bCon = If(oDr.ChkPass("일003", 74, "") AndAlso oDr.x복수공급자고정 = 0, 1, 0)
 
-        bCon = If(oDr.svRCOMP = 0, False, True)
+        bCon = If(oDr.svRCOMP = 0, False, bCon)
 
-
+        Return bCon
     End Function
     <WebMethod()> _
     Public Function sCUSTJAN_DATE(ByVal key As String) As String
@@ -100,7 +100,10 @@ Partial Public Class WS_TioSeek
         sInit = oDr.ini.F공통처리초기화읽기(oDr)
         ' A non-empty string from the initialization read is an error message and is sent back
         ' in place of the balance.
-        If sInit <> "" Then Return sInit
+        If sInit <> "" Then
+            oDr.Conn.Close()
+            Return sInit
+        End If
 
         oDr.LoadCfg(False)
 
@@ -140,13 +143,16 @@ Partial Public Class WS_TioSeek
             ' Any exception's message is returned as the whole result, so the caller receives
             ' text instead of a formatted amount.
             ubound = exp.Message
+            oDr.Conn.Close()
             Return ubound
 
         End Try
         ' At most one of the two amounts is non-zero, so the sum is simply the balance from
         ' whichever branch ran. oDr.TRA turns it into the returned string, using xxPICGUM and
         ' 7.
-        Return oDr.TRA(dAfterMawon + dMawonCurr, oDr.xxPICGUM, 7)
+        Dim sResult As String = oDr.TRA(dAfterMawon + dMawonCurr, oDr.xxPICGUM, 7)
+        oDr.Conn.Close()
+        Return sResult
 
     End Function
 
@@ -234,6 +240,7 @@ Partial Public Class WS_TioSeek
         ' An initialization failure is reported as one error row carrying the returned
         ' message.
         If bRtn <> "" Then
+            oDr.Conn.Close()
             sJunNoRow = sJunNoDataTable.NewRow
             sJunNoRow.Item("실행일자") = DTOC4(Today, False)
             sJunNoRow.Item("결과메세지") = bRtn
@@ -252,6 +259,7 @@ Partial Public Class WS_TioSeek
             ' Only a result starting with "ERR7-" counts as a protection failure, and its full
             ' text goes into the detail column.
             If drLEFT(bRtn, 5) = "ERR7-" Then
+                oDr.Conn.Close()
                 sJunNoRow = sJunNoDataTable.NewRow
                 sJunNoRow.Item("실행일자") = DTOC4(Today, False)
                 sJunNoRow.Item("결과메세지") = "전표보호 에러[ERR7]"
@@ -265,6 +273,7 @@ Partial Public Class WS_TioSeek
         ' Only a result starting with "ERR1-" stops processing; any other return from aszz
         ' continues.
         If drLEFT(bRtn, 5) = "ERR1-" Then
+            oDr.Conn.Close()
             sJunNoRow = sJunNoDataTable.NewRow
             sJunNoRow.Item("실행일자") = DTOC4(Today, False)
             sJunNoRow.Item("결과메세지") = "거래처구례정보로딩 실패에러[ERR1-1]"
@@ -301,6 +310,7 @@ Partial Public Class WS_TioSeek
         bRtn = aszy("", nRowMulSplCon, -1, strKind)
 
         If drLEFT(bRtn, 5) = "ERR3-" Then
+            oDr.Conn.Close()
             sJunNoRow = sJunNoDataTable.NewRow
             sJunNoRow.Item("실행일자") = DTOC4(Today, False)
             sJunNoRow.Item("결과메세지") = bRtn
@@ -472,6 +482,7 @@ Partial Public Class WS_TioSeek
                 dt.Rows.Add(sJunNoRow)
             Next
 
+            oDr.Conn.Close()
             Return dt
         End With
 
