@@ -67,15 +67,15 @@ Partial Public Class WS_TioSeek
         DBD_SQL = ""
         If Me.fr_디비년월일1.Length = 8 And Me.fr_디비년월일2.Length = 8 Then
             DBD_SQL = "TAB112"
-            ' The date expression ends with a two-character piece of the start value, taken
+            ' The date expression uses a two-character piece of the start value, taken
             ' through util.drLEFT.
-            daysCon = " CONVERT(SMALLDATETIME,DBDATE" & util.drLEFT(fr_디비년월일1, 2)
+            daysCon = " CONVERT(SMALLDATETIME,DBDATE" & util.drLEFT(fr_디비년월일1, 2) & ")"
             BOX_KEY = fr_디비년월일1
         Else
             ' A non-empty daysCon from the caller is kept. Only an empty one gets the default,
             ' built the same way from BOX_KEY.
             If daysCon = "" Then
-                daysCon = " CONVERT(SMALLDATETIME,DBDATE" & util.drLEFT(BOX_KEY, 2)
+                daysCon = " CONVERT(SMALLDATETIME,DBDATE" & util.drLEFT(BOX_KEY, 2) & ")"
             End If
 
             ' Types 4, 15 and 16 join TAB116 on PBBOXQRCODE, and types 20, 22 and 23 join TAB114
@@ -112,7 +112,7 @@ Partial Public Class WS_TioSeek
 
         ' Builds the inner source first: the date expression and the three account key columns,
         ' from TAB112 joined to TAB124 where FBANK, FCARD and FCASH all equal the TAB124 LOGID.
-        SQL = " (" & daysCon & ", TAB112.FBANK, TAB112.FCARD, TAB112.FCASH " & _
+        SQL = " (SELECT " & daysCon & ", TAB112.FBANK, TAB112.FCARD, TAB112.FCASH " & _
               " FROM TAB112 INNER JOIN  " & _
               "TAB124 ON TAB112.FBANK = TAB124.LOGID AND TAB112.FCARD = TAB124.LOGID AND TAB112.FCASH = TAB124.LOGID "
         ' Uses the inner part as the FROM source of the outer column list. pno is always empty
@@ -153,9 +153,9 @@ Partial Public Class WS_TioSeek
             ad_Table = New System.Data.DataTable
             adapter.Fill(ad_Table)
         Catch oEx
-            ' On failure it shows a message box and returns the error string without touching the
-            ' grid. ERROR_GF_CALL1 keeps its incoming value.
-            MsgBox(oEx.Message)
+            ' On failure it writes the message to the trace output and returns the error string
+            ' without touching the grid. ERROR_GF_CALL1 keeps its incoming value.
+            System.Diagnostics.Trace.WriteLine(oEx.Message)
             fn_GET_SHARE = "에러발생:" & oEx.Message
             Exit Function
         End Try
