@@ -189,6 +189,7 @@ Partial Public Class WS_TioSeek
         Dim dtTab As DataTable
         Dim row As System.Data.DataRow
         Dim nLoop As Integer
+        Dim oConn As OleDbConnection = Nothing
 
         If StringStore.GetFlag(19912) = True Then
         Else
@@ -243,6 +244,7 @@ Partial Public Class WS_TioSeek
             DrWeb.xPASSWORD = sPWD
             DrWeb.ini = New Dr_ini_Web()
             DrWeb.Conn = New System.Data.OleDb.OleDbConnection(DrWeb.ConnStr)
+            oConn = DrWeb.Conn
             DrWeb.ParamConn = DrWeb.Conn
             DrWeb.Conn.Open()
             Call DrWeb.GEJONG_READ(DrWeb.Conn)
@@ -255,6 +257,7 @@ Partial Public Class WS_TioSeek
             row(StringStore.GetString(3706456)) = sMsg
             row(StringStore.GetString(3706470)) = ""
             dtTab.Rows.Add(row)
+            If oConn IsNot Nothing Then oConn.Dispose()
             Return dtTab
         End If
 
@@ -306,6 +309,7 @@ Partial Public Class WS_TioSeek
             row(StringStore.GetString(3706932)) = sMsg
             row(StringStore.GetString(3706946)) = ""
             dtTab.Rows.Add(row)
+            If oConn IsNot Nothing Then oConn.Dispose()
             Return dtTab
         End If
 
@@ -327,6 +331,7 @@ Partial Public Class WS_TioSeek
             sTAB.Rows.Add(row)
         Next
 
+        If oConn IsNot Nothing Then oConn.Dispose()
         Return sTAB
     End Function
 
