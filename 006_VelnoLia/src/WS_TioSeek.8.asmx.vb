@@ -73,7 +73,7 @@ Partial Public Class WS_TioSeek
             End If
             xsql &= " AND C3 = '" & 감사지점 & "' AND INC = " & x지점고정 & " "
         ElseIf x지점고정 = -1 Then
-            xsql &= " AND C3 in () "
+            xsql &= " AND 1=0 "
         ElseIf chk지점허용.Checked Then
             xsql &= ""
         Else
@@ -108,7 +108,9 @@ Partial Public Class WS_TioSeek
 
         End If
         If xsql <> "" Then
-            aps = " AND (" & xsql
+            xsql = xsql.Trim()
+            If xsql.StartsWith("AND ") Then xsql = xsql.Substring(4)
+            aps = " AND (" & xsql & ") "
         End If
 
         Dim strSQL, strSQL2 As String
@@ -205,8 +207,7 @@ Partial Public Class WS_TioSeek
                         Arry(1, iDxx) = rowD("C3")
                 End Select
 
-                ' prevc3 changes only when a new group is created, so later rows are compared with
-                ' the kind of the most recently created group, not with their own group's kind.
+                ' prevc3 records the kind of the most recently created group.
                 prevc3 = Arry(1, iDxx)
                 Arry(2, iDxx) = bb
                 Arry(6, iDxx) = rowD("MOSUB")
@@ -216,7 +217,7 @@ Partial Public Class WS_TioSeek
             End If
 bypass3:
             '================================================================================
-            If rowD("C3") = prevc3 Then
+            If rowD("C3") = dt2.Rows(Arry(2, iDxx))("C3") Then
 
                 Arry(8, iDxx) += rowD("SA1")
                 Arry(9, iDxx) += rowD("SA2")
@@ -307,7 +308,7 @@ bypass3:
             Dim dv As DataView = dt.DefaultView
             ' dv is dt.DefaultView itself, so the filter set here is what the count and index
             ' below see.
-            dv.RowFilter = "C4=" & x & " and NIK =" & iDxx & " and c3=" & int년3 & " and year(DTA) = " & YEAR4(c3) & " "
+            dv.RowFilter = "C4=" & x & " and NIK =" & iDxx & " and c3=" & int년3 & " and CONVERT(DTA, 'System.DateTime') >= #1/1/" & CInt(YEAR4(c3)) & "# and CONVERT(DTA, 'System.DateTime') < #1/1/" & (CInt(YEAR4(c3)) + 1) & "# "
 
             Dim rowDS As DataRowView
             Dim 비고옵션 As New GTIT_BIGO
