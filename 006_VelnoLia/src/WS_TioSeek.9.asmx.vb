@@ -364,7 +364,7 @@ Partial Public Class WS_TioSeek
             If 거래구분 = 1 Or 거래구분 = 5 Or 거래구분 = 11 Or 거래구분 = 12 Then
                 수금액 = 수금액 + 공급가
                 If 거래구분 = 1 Then
-                    수금액 = 수금액 + (공급가 + 세액)
+                    수금액 = 수금액 + 세액
                 End If
             End If
 
@@ -513,36 +513,36 @@ Partial Public Class WS_TioSeek
                 Select Case aswz
                     Case 1
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713234", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713246", 품목코드, False, False) & util.drSTR(행번호, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713234", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713246", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
                         Else
-                            정렬키.Add("S3713256" & util.drSTR(행번호, 5))
+                            정렬키.Add("S3713256" & util.drSTR(행목록.Count - 1, 5))
                         End If
                     Case 2
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713264", 품목코드, False, False) & util.drSTR(행번호, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713264", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
                         Else
-                            정렬키.Add("S3713278" & util.drSTR(행번호, 5))
+                            정렬키.Add("S3713278" & util.drSTR(행목록.Count - 1, 5))
                         End If
                     Case 3
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713286", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713298", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713310", 품목코드, False, False) & util.drSTR(행번호, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713286", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713298", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713310", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
                         Else
-                            정렬키.Add("S3713320" & util.drSTR(행번호, 5))
+                            정렬키.Add("S3713320" & util.drSTR(행목록.Count - 1, 5))
                         End If
                     Case 4
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713328", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713342", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713354", 품목코드, False, False) & util.drSTR(행번호, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713328", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713342", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713354", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
                         Else
-                            정렬키.Add("S3713364" & util.drSTR(행번호, 5))
+                            정렬키.Add("S3713364" & util.drSTR(행목록.Count - 1, 5))
                         End If
                     Case 5
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713372", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713386", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713398", 품목코드, False, False) & util.drSTR(행번호, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713372", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713386", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713398", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
                         Else
-                            정렬키.Add("S3713408" & util.drSTR(행번호, 5))
+                            정렬키.Add("S3713408" & util.drSTR(행목록.Count - 1, 5))
                         End If
                     Case Else
-                        정렬키.Add(util.drSTR(행번호, 5))
+                        정렬키.Add(util.drSTR(행목록.Count - 1, 5))
                 End Select
             End If
         Next
@@ -826,6 +826,7 @@ Partial Public Class WS_TioSeek
                 누계금액 = 누계금액 + util.drVAL(aswr.Cells(출력행, aswr.Pos("S3714956")).Text, True)
                 누계세액 = 누계세액 + util.drVAL(aswr.Cells(출력행, aswr.Pos("S3714968")).Text, True)
                 합계수량 = 합계수량 + util.drVAL(aswr.Cells(출력행, aswr.Pos("S3714982")).Text, True)
+                합계금액 = 합계금액 + util.drVAL(aswr.Cells(출력행, aswr.Pos("S3714526")).Text, True)
                 Select Case asww
                     Case 1
                         aswr.Cells(출력행, aswr.Pos("S3715002")).Text = aszq.TRA(누계박스, aszq.xxPICEA, "S3715022")
