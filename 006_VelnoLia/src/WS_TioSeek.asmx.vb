@@ -258,6 +258,7 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
                 발송처 = hfaxno.Trim ' 2010.05.20
             End If
         ElseIf hp세로 = "메일" Then
+            발송처 = hemail.Trim
             로그인결과 = SMS자동서버로그인()
             ' Mail needs a successful SMS자동서버로그인. Any non-empty result is returned as the error.
             If 로그인결과.Length > 0 Then
@@ -447,6 +448,9 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
                 noteImage(cnt).Dispose()
             Next cnt
         Catch exp As Exception
+            For k = cnt To noteImage.Length - 1
+                If noteImage(k) IsNot Nothing Then noteImage(k).Dispose()
+            Next k
             imsi1 = "거래명세표 종이양식호출오류 : " & exp.Message
             WS_Util1.DB에러리포트(crp, "거래명세표종이양식호출오류 : " & imsi1)
             return_value = imsi1
@@ -500,6 +504,7 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
         Dim sqlList As String
         Dim vat_ip, vat_port As String
         Dim _errBox As String
+        Dim dB As OleDbConnection = Nothing
         _errBox = ""
         Try
 
@@ -544,7 +549,7 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
             fs = New FileStream(exceldirjpg, FileMode.Create)
             Dim file As New StreamWriter(fs, System.Text.Encoding.UTF8)
             For cnt = 0 To noteNames.Length - 1
-                file.WriteLine("<IMG src=""" & noteNames(cnt) & """ width=""1111 height=300"" border=0>")
+                file.WriteLine("<IMG src=""" & noteNames(cnt) & """ width=""1111"" height=""300"" border=0>")
             Next cnt
             file.Close()
 
@@ -556,7 +561,7 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
             Dim 수신메일 As String = util.STRT(hemail, "'", "")
             sql2 = "INSERT INTO 전자우송설정 (전송번호, 서버IP, 서버Port, 회사팩스, 첨부파일) VALUES (?, ?, ?, ?, ?)"
             System.Threading.Thread.Sleep(5000)
-            Dim dB As OleDbConnection = New OleDbConnection(fps)
+            dB = New OleDbConnection(fps)
             ' _errBox records the last stage reached, so the catch message shows whether opening
             ' or the first or second insert failed.
             _errBox = "Access Db에 접근 시작"
@@ -592,6 +597,7 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
             ' stored.
             imsi1 = "전자우송 완료 : " & hemail
         Catch exi As Exception
+            If dB IsNot Nothing Then dB.Close()
             imsi1 = "전자우송 오류 [" & _errBox & "] " & exi.Message
             WS_Util1.DB에러리포트(crp, "전자우송리포트 : " & imsi1)
         End Try
