@@ -306,6 +306,7 @@ Partial Module WS_Util1
         '=======================================================================================
 		
         err_msg = DrWEB.ini.F공통처리초기화읽기(DrWEB)
+        DrWEB.Conn.Close()
         If err_msg <> "" Then
             dr = rtn.NewRow
             dr.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3726980)) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3726992) '에러
