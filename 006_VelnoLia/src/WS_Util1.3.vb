@@ -112,8 +112,10 @@ Partial Module WS_Util1
                     CFC.CommandText = "UPDATE LeeHospital" & _
                                         " SET LastDate='" & Format(Now, "yyyy-MM-dd") & "' ," & _
                                         "Conn = ? ," & _
-                                        "LoginCount=" & LoginCount
+                                        "LoginCount=" & LoginCount & _
+                                        " WHERE Hos_ID = ?"
                     CFC.Parameters.AddWithValue("Conn", xID.ToUpper & "-" & PassLevel + 1)
+                    CFC.Parameters.AddWithValue("Hos_ID", Hos_ID)
                     CFC.ExecuteNonQuery()
                 End If
             Else
@@ -135,6 +137,8 @@ Partial Module WS_Util1
             dr("DATA") = ex.Message
             dt.Rows.Add(dr)
             Return dt
+        Finally
+            CFConn.Close()
         End Try
 
         Dim HConn As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.HostConnStr)
@@ -238,6 +242,7 @@ Partial Module WS_Util1
             dr("MSG") = "PF150601_006"
             dr("DATA") = 메세지
             dt.Rows.Add(dr)
+            _Dr_Web.Conn.Close()
             Return dt
         End If
         Try
@@ -295,6 +300,8 @@ Partial Module WS_Util1
 
         Catch ex As Exception
             DB에러리포트(YOBUN, xID, "WS Error-2015320-5-!" & ex.Message)
+        Finally
+            _Dr_Web.Conn.Close()
         End Try
         '******************************************************************
         ' OCS에 사용하는 SQL문에서 사용하는 자리수 만큼 추출후 길이가
