@@ -161,7 +161,7 @@ Partial Module WS_Util1
         topic = DR_WEB.ini.F공통처리초기화읽기(DR_WEB)
         If topic <> "" Then
             ' Failure is reported as one row whose only non-empty field is the price, set to
-            ' "SystemError". The connection stays open on this return.
+            ' "SystemError". The connection is closed before this return.
             dr = dt.NewRow
             dr("ROWID") = ""
             dr(mCODE) = ""
@@ -183,6 +183,7 @@ Partial Module WS_Util1
             dr("주문검색") = ""
 
             dt.Rows.Add(dr)
+            DR_WEB.Conn.Close()
             Return dt
         End If
 
@@ -288,7 +289,10 @@ Partial Module WS_Util1
         End If  '-복수가격검색-
 
         '바코드 검색이 없으면 빠져 나간다 
-        If dtLASTok.Rows.Count = 0 Then Return dt
+        If dtLASTok.Rows.Count = 0 Then
+            DR_WEB.Conn.Close()
+            Return dt
+        End If
 
         ' item_code has one entry per search row, in row order, so NewPrice is read with the same
         ' index ij.
@@ -363,7 +367,7 @@ Partial Module WS_Util1
             dt.Rows.Add(dr)
             If ipos > -1 Then Exit For
         Next
-        ' The connection is closed only on this normal return path.
+        ' The connection is also closed on this normal return path.
         DR_WEB.Conn.Close()
 
         Return dt
