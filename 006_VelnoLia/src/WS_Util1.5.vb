@@ -139,6 +139,7 @@ Partial Module WS_Util1
 
         drWeb.Conn = New Data.OleDb.OleDbConnection(drWeb.ConnStr)
         drWeb.Conn.Open()
+        Try
 
         OUTDATE = drWeb.ini.F공통처리초기화읽기(drWeb)
 
@@ -321,6 +322,9 @@ gtend:
 
         Return dtBAS
 
+        Finally
+            drWeb.Conn.Close()
+        End Try
 
     End Function
 
