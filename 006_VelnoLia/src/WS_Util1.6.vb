@@ -122,6 +122,7 @@ Partial Module WS_Util1
             ' QnA table.
             Msg = .ini.F공통처리초기화읽기(Tzs)
             If Msg <> "" Then
+                .Conn.Close()
                 Return ds
             End If
             ' A failed staff lookup is ignored, so cfg영업고정코드 keeps whatever value Tzs already
@@ -149,6 +150,7 @@ Partial Module WS_Util1
             ' No matching question row means there is nothing to enrich, so the empty table is
             ' returned.
             If ds.Rows.Count = 0 Then
+                Tzs.Conn.Close()
                 Return ds
             End If
             주문조회SQL = "select * from hwp_qna_sub where fcust=? and autokey=? order by title,code"
@@ -162,6 +164,7 @@ Partial Module WS_Util1
         Catch ex As Exception
             ' Any query failure returns whatever ds already holds, and the Finally block still
             ' closes the host connection.
+            Tzs.Conn.Close()
             Return ds
         Finally
             Conn.Close()
@@ -196,7 +199,7 @@ Partial Module WS_Util1
 
         ' The rtcd prefix decides whether the print flag is on, and that flag gates the
         ' paper-price section.
-        If util.drLEFT(util.NullToStr(주문r("rtcd")), 10) = "auto 1 1 " Then
+        If util.drLEFT(util.NullToStr(주문r("rtcd")), 9) = "auto 1 1 " Then
             btn인쇄.Enabled = True
         Else
             btn인쇄.Enabled = False
@@ -415,7 +418,7 @@ Partial Module WS_Util1
                 For 랜형식 = 0 To 랜dt.Rows.Count - 1
                     nr("Name") = nr("Name") & "▣" & util.NullToStr(랜dt.Rows(랜형식)("lancode")) & " "
                     nr("rtcd") = nr("rtcd") & "▣" & util.SUBS(util.NullToStr(랜dt.Rows(랜형식)("ymds")), 3, 8) & " "
-                    Dim mymemo As String = CStr(랜dt.Rows(랜형식)("mymemo"))
+                    Dim mymemo As String = util.NullToStr(랜dt.Rows(랜형식)("mymemo"))
                     If mymemo = "" Then
                         nr("sinfo") = nr("sinfo") & ",-"
                         If i = 0 Then
@@ -511,16 +514,16 @@ Partial Module WS_Util1
             drSetting = ds3.NewRow
             drSetting("menu_code") = util.NullToStr(ctrl("menu_code"))
             drSetting("menu_title") = util.NullToStr(ctrl("menu_title"))
-            drSetting("active") = util.NullToStr(ctrl("active"))
-            drSetting("major") = util.NullToStr(ctrl("major"))
-            drSetting("minor") = util.NullToStr(ctrl("minor"))
-            drSetting("sort") = util.NullToStr(ctrl("sort"))
+            drSetting("active") = util.drVAL(util.NullToStr(ctrl("active")), True)
+            drSetting("major") = util.drVAL(util.NullToStr(ctrl("major")), True)
+            drSetting("minor") = util.drVAL(util.NullToStr(ctrl("minor")), True)
+            drSetting("sort") = util.drVAL(util.NullToStr(ctrl("sort")), True)
             drSetting("comment") = util.NullToStr(ctrl("comment"))
             drSetting("open_event") = util.NullToStr(ctrl("open_event"))
-            drSetting("popup") = util.NullToStr(ctrl("popup"))
-            drSetting("width") = util.NullToStr(ctrl("width"))
-            drSetting("height") = util.NullToStr(ctrl("height"))
-            drSetting("nowrap") = util.NullToStr(ctrl("nowrap"))
+            drSetting("popup") = util.drVAL(util.NullToStr(ctrl("popup")), True)
+            drSetting("width") = util.drVAL(util.NullToStr(ctrl("width")), True)
+            drSetting("height") = util.drVAL(util.NullToStr(ctrl("height")), True)
+            drSetting("nowrap") = util.drVAL(util.NullToStr(ctrl("nowrap")), True)
             drSetting("qbuff") = util.NullToStr(ctrl("qbuff"))
             drSetting("fsk") = util.NullToStr(ctrl("fsk"))
             drSetting("remark") = util.NullToStr(ctrl("remark"))
@@ -528,6 +531,7 @@ Partial Module WS_Util1
         Next
         ' Only the reshaped tabSetting table is returned on this path; ds and its other columns
         ' are not part of the result.
+        Tzs.Conn.Close()
         QnaSub = ds3
     End Function
 
