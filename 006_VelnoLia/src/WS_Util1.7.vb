@@ -45,8 +45,8 @@ Partial Module WS_Util1
     Public Function dt거래처읽기(ByVal c상호 As String, ByVal c전화번호 As String, ByVal c사업번호 As String) As DataTable
 
 
-        c전화번호 = STRT(c전화번호, "(", ")")
-        c전화번호 = STRT(c전화번호, "(", ")")
+        c전화번호 = STRT(c전화번호, "(", "")
+        c전화번호 = STRT(c전화번호, ")", "")
         c전화번호 = STRT(c전화번호, "-", "")
         Dim oDA As OleDbDataAdapter
         Dim Conn As OleDbConnection = New OleDbConnection(VipConnStr)
@@ -141,7 +141,15 @@ Partial Module WS_Util1
 
             Dim cmdCount As System.Data.OleDb.OleDbCommand = HostConn.CreateCommand()
             If oDr.cfg영업고정코드 > 0 Then
-                cmdCount.CommandText = "UPDATE 거래처 SET 마지막웹접속일='" & DTOC4(Now, False) & "',최종접속직원='" & p직원명 & "'"
+                cmdCount.CommandText = "UPDATE 거래처 SET 마지막웹접속일='" & DTOC4(Now, False) & "',최종접속직원='" & p직원명 & "' WHERE 거래처코드=?"
+                cmdCount.Parameters.AddWithValue("@거래처코드", p거래처코드)
+                Dim lOpened As Boolean = (HostConn.State <> ConnectionState.Open)
+                If lOpened Then HostConn.Open()
+                Try
+                    cmdCount.ExecuteNonQuery()
+                Finally
+                    If lOpened Then HostConn.Close()
+                End Try
             End If
 
 
@@ -173,10 +181,10 @@ Partial Module WS_Util1
                 Dim a미회수계산서 As New ArrayList()
                 Dim r As DataRow
                 r = DT.Rows(0)
-                i사무실배달비 = CInt(NullToStr(r("매출배달비")))
+                i사무실배달비 = CInt(NullToNum(r("매출배달비")))
                 Dim s미회수 As String = NullToStr(r("미회수")).Trim
                 Dim s미회수월 As String = NullToStr(r("미회수월")).Trim
-                If drRIGHT(s미회수월, 5) <> "[0000]" AndAlso s미회수월 <> "" Then
+                If drRIGHT(s미회수월, 6) <> "[0000]" AndAlso s미회수월 <> "" Then
                     a미회수계산서.Add(s미회수월)
                 End If
 
@@ -184,7 +192,7 @@ Partial Module WS_Util1
                 Dim n As Integer
                 For n = 0 To s미회수List.Length - 1
                     s미회수 = s미회수List(n)
-                    If a미회수계산서.IndexOf(s미회수) = -1 AndAlso s미회수.Length = 12 AndAlso drRIGHT(s미회수, 5) <> "[0000]" Then
+                    If a미회수계산서.IndexOf(s미회수) = -1 AndAlso s미회수.Length = 12 AndAlso drRIGHT(s미회수, 6) <> "[0000]" Then
                         a미회수계산서.Add(s미회수)
                     End If
                 Next
