@@ -61,8 +61,8 @@ Partial Module WS_Util1
             r = oDV거래처최근거래.Item(nCount)
             iDetailType = r("전표종류")
             iPanCode = r("품목코드")
-            iJunpyoCode = r("거래처코드")
-            cGuraeName = r("거래처")
+            iJunpyoCode = NullToNum(r("거래처코드"))
+            cGuraeName = NullToStr(r("거래처"))
 
             ' A positive 품목코드 marks an item line whose text is built from name and spec. Other
             ' rows are described by amounts only.
@@ -215,9 +215,10 @@ Partial Module WS_Util1
             End If
 
             ReDim arRtn(3)
-            ' f3 is treated as 1-based: f3 = 1 reads aFWORK(0). An f3 of zero or null gives index
-            ' -1.
-            arRtn(0) = config.aFWORK(NullToNum(r("f3")) - 1)
+            ' f3 is treated as 1-based: f3 = 1 reads aFWORK(0). An f3 of zero or null gives "0", as
+            ' for no match.
+            Dim nF3 As Integer = NullToNum(r("f3"))
+            arRtn(0) = If(nF3 > 0, config.aFWORK(nF3 - 1), "0")
             arRtn(1) = "□ 종류: " & NullToStr(r("단말기")) & "단말기"
             arRtn(2) = c계약종료
             arRtn(3) = i업태
