@@ -87,7 +87,8 @@ Public Class WebUserCount
                                         {"ADR", "", ""},
                                         {"WebDbNm", "", ""},
                                         {"DATA_TYPE", "DB TYPE" & ChrW(13) & ChrW(10) & "(txt, mdb, mssql)", ""},
-                                        {"COMMENTS", "", ""}}
+                                        {"COMMENTS", "", ""},
+                                        {"RecNum", "", ""}}
 
         fp유틸.spEXTEND = New String(,) {}
         fp유틸.fp정의(False, True)
@@ -97,7 +98,7 @@ Public Class WebUserCount
         cbox.ThreeState = False
         cbox.TextTrue = "1"
         cbox.TextFalse = ""
-        Me.fpS.Columns(fp유틸.pos("DATA_TYPE", True, True)).CellType = cbox
+        Me.fpS.Columns(0).CellType = cbox
 
         Me.fpS.Columns(fp유틸.pos("HptsECOD", True, True)).Locked = False
         Me.fpS.Columns(fp유틸.pos("HptsECOD", True, True)).Visible = Me.bt삭제.Visible
@@ -219,8 +220,9 @@ Public Class WebUserCount
                 fpS.Cells(iROW, fp유틸.pos("LC_NAME", True, True)).Text = NullToStr(.Item("LC_NAME"))
                 fpS.Cells(iROW, fp유틸.pos("CHKTIME", True, True)).Text = NullToStr(.Item("CHKTIME"))
                 fpS.Cells(iROW, fp유틸.pos("ADR", True, True)).Text = NullToStr(.Item("ADR"))
-                fpS.Cells(iROW, fp유틸.pos("DATA_TYPE", True, True)).Text = .Item("DATA_TYPE")
+                fpS.Cells(iROW, fp유틸.pos("DATA_TYPE", True, True)).Text = NullToStr(.Item("DATA_TYPE"))
                 fpS.Cells(iROW, fp유틸.pos("COMMENTS", True, True)).Value = NullToNum(.Item("COMMENTS"))
+                fpS.Cells(iROW, fp유틸.pos("RecNum", True, True)).Value = NullToNum(.Item("RecNum"))
                 fpS.Cells(iROW, fp유틸.pos("UPDDT", True, True)).Text = .Item("UPDDT")
 
             End With
