@@ -68,7 +68,7 @@ Public Class WorkStat
 
         ' The query has no WHERE clause, so the READDATE check in the loop decides which employees
         ' get a row.
-        Dim SqlStr As String = "SELECT " & EMPLOYEENO & " FROM " & DB.Insa & " ORDER BY " & EMPLOYEENO '//K2
+        Dim SqlStr As String = "SELECT " & EMPLOYEENO & "," & READDATE & " FROM " & DB.Insa & " ORDER BY " & EMPLOYEENO '//K2
 
         adp = New OleDb.OleDbDataAdapter(SqlStr, conn)
         tbl = New DataTable
@@ -219,7 +219,7 @@ Public Class WorkStat
             ' IN_TIME출근, padded with spaces and cut to INTIME8SIZE characters, sorts before
             ' REAL_INTIME출근 padded the same way. Padding both sides to the same width makes the
             ' string comparison line up character by character.
-            State2 = "SELECT " & WORKSTATE & "," & EMPLOYEENO & " FROM " & DB.WorkTime _
+            State2 = "SELECT " & WORKSTATE & "," & EMPLOYEENO & "," & State출입 & " FROM " & DB.WorkTime _
                      & " WHERE LEFT(" & WORKSTATE & ",5) = ? AND " _
                      & " LEFT(RTRIM(LTRIM(" & IN_TIME출근 & ")) + SPACE(8)," & INTIME8SIZE & ") < LEFT(RTRIM(LTRIM(" & REAL_INTIME출근 & ")) + SPACE(8)," & INTIME8SIZE & ") AND " _
                      & IN_TIME출근 & " >= 'A'  "
@@ -227,7 +227,7 @@ Public Class WorkStat
         Else
             ' Leaving mode compares OUT_TIME퇴근 with REAL_OUTTIME퇴근 at OUTTIME8SIZE width, but
             ' still filters on IN_TIME출근 >= 'A'.
-            State2 = "SELECT " & WORKSTATE & "," & EMPLOYEENO & " FROM " & DB.WorkTime _
+            State2 = "SELECT " & WORKSTATE & "," & EMPLOYEENO & "," & State출입 & " FROM " & DB.WorkTime _
                       & " WHERE LEFT(" & WORKSTATE & ",5) = ? AND " _
                       & " LEFT(RTRIM(LTRIM(" & OUT_TIME퇴근 & ")) + SPACE(8)," & OUTTIME8SIZE & ") < LEFT(RTRIM(LTRIM(" & REAL_OUTTIME퇴근 & ")) + SPACE(8)," & OUTTIME8SIZE & ") AND " _
                       & IN_TIME출근 & " >= 'A'  "
@@ -484,7 +484,7 @@ Public Class WorkStat
         ' An exact match on the full date string, or a match of the part taken by SUBS against
         ' alYoil, makes the day a holiday.
         If alMon.IndexOf(lDate) > -1 Then Return False
-        If alYoil.IndexOf(SUBS(lDate, 4, 5)) > -1 Then Return False
+        If alYoil.IndexOf(SUBS(DTOC(d날짜, True, 0), 5, 4)) > -1 Then Return False
 
         Return True
     End Function
