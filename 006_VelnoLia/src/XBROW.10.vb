@@ -99,7 +99,11 @@ Partial Public Class XBROW
             Dim cc As New OleDb.OleDbConnection(config.ConnStr)
             ' Opens its own connection just to recompute the 기한관리 cell for this customer and
             ' closes it right after.
-            cc.Open() : lstitem.Cells(i, f.pos("기한관리", True, True)).Text = util.TRG(CUSTJAN_DATE(cc, DTOC(config.x가상시계, False, 0), -1, Now항목코드, 0, 0, False), config.xxPICGUM, "") : cc.Close()
+            Try
+                cc.Open() : lstitem.Cells(i, f.pos("기한관리", True, True)).Text = util.TRG(CUSTJAN_DATE(cc, DTOC(config.x가상시계, False, 0), -1, Now항목코드, 0, 0, False), config.xxPICGUM, "")
+            Finally
+                cc.Close()
+            End Try
         ElseIf is매출계산서발행유무체크 = True Then
 
             Me.Cursor = Cursors.WaitCursor
@@ -153,13 +157,13 @@ Partial Public Class XBROW
                     End If
                 End If
                 Dim slip_dt As New DataTable, ls As String
-                ' Walks from the newest year down, so the first year that yields a row gives the
-                ' most recent slip date and stops the loop.
+                ' Walks from the newest year down, so the first year whose sales date wins gives
+                ' the most recent slip date and stops the loop.
                 For y As Integer = nowY To startY Step -1
                     ' Each branch pads its missing date as '0' and prefixes the real date with
                     ' '0'. The CASE therefore picks the real date in either branch, and the string
                     ' ordering returns the latest of them.
-                    ls = "select top 1 (case when 판매일 > 구매일 then 판매일 else 구매일 end)
+                    ls = "select top 1 (case when 판매일 > 구매일 then 판매일 else 구매일 end), (case when 판매일 > 구매일 then 1 else 0 end)
                            from (select '0'+convert(varchar(8),판매일) as 판매일, '0' as 구매일 from ksaleh" + cYY(y) + " where 거래처내부코드=" & Now항목코드 &
                         " union select '0' as 판매일, '0'+convert(varchar(8),구매일) as 구매일 from kbuyh where 거래처코드=" & Now항목코드 & ") a
                            order by  (case when 판매일 > 구매일 then 판매일 else 구매일 end) desc"
@@ -168,7 +172,7 @@ Partial Public Class XBROW
                         slip_dt = New DataTable : adpt.Fill(slip_dt)
                         If slip_dt.Rows.Count > 0 Then
                             lstitem.Cells(i, f.pos("비고", True, True)).Text = util.YEAR4(slip_dt.Rows(0).Item(0))
-                            Exit For
+                            If CInt(slip_dt.Rows(0).Item(1)) = 1 Then Exit For
                         End If
                     Catch ex As Exception
                         ' A query failure closes the connection and leaves the whole handler, so
