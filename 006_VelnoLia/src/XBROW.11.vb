@@ -114,15 +114,18 @@ Partial Public Class XBROW
                 cmd = cn2.CreateCommand()
                 cmd.CommandText = "" & CStr(코드)
                 rd = cmd.ExecuteReader()
-                ' If the query returns no row, the name and phone stay empty, so the phone check
-                ' below stops the handler.
-                If rd.Read() Then
-                    s이름 = CStr(rd(""))
-                    s휴대폰 = util.NullToStr(rd(""))
-                    s기타 = CStr(DBUtil.GuraeRead("", 코드, False, False))
-                End If
-                rd.Close()
-                cn2.Close()
+                Try
+                    ' If the query returns no row, the name and phone stay empty, so the phone check
+                    ' below stops the handler.
+                    If rd.Read() Then
+                        s이름 = CStr(rd(""))
+                        s휴대폰 = util.NullToStr(rd(""))
+                        s기타 = CStr(DBUtil.GuraeRead("", 코드, False, False))
+                    End If
+                Finally
+                    rd.Close()
+                    cn2.Close()
+                End Try
         End Select
         ' An empty phone number ends the handler before the message screen is opened or anything
         ' is queued.
