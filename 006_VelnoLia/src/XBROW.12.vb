@@ -47,8 +47,8 @@ Partial Public Class XBROW
     Private atgx As Boolean
 
     ''' <summary>
-    ''' Reads saved colours only when p컬러자료 is empty; otherwise the split works on an empty strData,
-    ''' so every slot falls back to its default in atgd.
+    ''' Reads saved colours only when p컬러자료 is empty; otherwise the split works on p컬러자료 itself,
+    ''' and any slot it does not give falls back to its default in atgd.
     ''' </summary>
     Public Sub F사용자컬러읽기(ByVal p컬러자료 As String)
         Dim strData As String = ""
@@ -58,6 +58,8 @@ Partial Public Class XBROW
             '2014 01 06 2호점  한방에서 250M인터넷시 약간의 DELAY로 항목색깔설정 FOR 화면리로딩시
             If p컬러자료 = "" Then
                 strData = util.cfgRead(Section, Company, "")
+            Else
+                strData = p컬러자료
             End If
             ' ReDim Preserve extends the array to nine entries so indexes 0 to 8 always exist;
             ' added entries are Nothing and also fall back to defaults.
