@@ -123,9 +123,9 @@ Partial Public Class XBROW
                 End If
 
                 If subKey = "" Then
-                    newSqlClause = SqlClause + str & Replace(CStr(cap), "0", "")
+                    newSqlClause = SqlClause + str
                 Else
-                    newSqlClause = CStr(SqlClause & " and " & subKey & " " & cap)
+                    newSqlClause = CStr(SqlClause & " and " & subKey & " ")
                 End If
 
                 ' Each pass builds its own connection and DataTable, so no result carries over
@@ -217,20 +217,24 @@ Partial Public Class XBROW
             Case 약품
 
                 conn = New OleDbConnection(config.ConnStr)
-                conn.Open()
+                reader = Nothing
+                Try
+                    conn.Open()
 
-                command = conn.CreateCommand
-                ' colCode is an Integer, so the filter value is always a bare number.
-                command.CommandText = "Select * from " + DBInfo.TABLE_NAMES.약품 + " where 약품코드 =" & CStr(colCode)
-                reader = command.ExecuteReader
-                ' If no row matches, both numbers and the message stay empty.
-                If reader.Read Then
-                    mobileNo = reader(DBInfo.전화번호)
-                    mobileNo2 = util.NullToStr(reader(DBInfo.핸드폰번호))
-                    마지막_SMS내역_수신문자 = DBUtil.GuraeRead("약품코드", colCode, False, False)
-                End If
-                reader.Close()
-                conn.Close()
+                    command = conn.CreateCommand
+                    ' colCode is an Integer, so the filter value is always a bare number.
+                    command.CommandText = "Select * from " + DBInfo.TABLE_NAMES.약품 + " where 약품코드 =" & CStr(colCode)
+                    reader = command.ExecuteReader
+                    ' If no row matches, both numbers and the message stay empty.
+                    If reader.Read Then
+                        mobileNo = util.NullToStr(reader(DBInfo.전화번호))
+                        mobileNo2 = util.NullToStr(reader(DBInfo.핸드폰번호))
+                        마지막_SMS내역_수신문자 = DBUtil.GuraeRead("약품코드", colCode, False, False)
+                    End If
+                Finally
+                    If Not reader Is Nothing Then reader.Close()
+                    conn.Close()
+                End Try
         End Select
 
         ' The list is replaced on every click. It always holds mobileNo2 at index 0 and the
@@ -286,12 +290,12 @@ Partial Public Class XBROW
                 Using strm As New MemoryStream(bitmapImage, 0, bitmapImage.Length)
                     strm.Write(bitmapImage, 0, bitmapImage.Length)
                     result = Image.FromStream(strm, True)
-                End Using
 
-                ' The image is shown in a modal ZoomImage window.
-                Dim dg As New ZoomImage(result)
-                dg.Text = "이미지보기"
-                dg.ShowDialog()
+                    ' The image is shown in a modal ZoomImage window.
+                    Dim dg As New ZoomImage(result)
+                    dg.Text = "이미지보기"
+                    dg.ShowDialog()
+                End Using
 
             Else
 
