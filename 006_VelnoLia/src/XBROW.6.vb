@@ -188,7 +188,7 @@ Partial Public Class XBROW
 
         ' Only with more than one connection in al멀티커넥션 is column 0 turned green for rows whose
         ' 입고지역 converts to 1 or more.
-        If config.al멀티커넥션.Count > 1 AndAlso f.pos("입고지역", True, True) Then '입고지역코드
+        If config.al멀티커넥션.Count > 1 AndAlso f.pos("입고지역", False, True) > -1 Then '입고지역코드
             For r = 0 To lstitem.RowCount - 1
                 c = athl(lstitem.Cells(r, f.pos("입고지역", True, True)).Text)
                 If c >= 1 Then
