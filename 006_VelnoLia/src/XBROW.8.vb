@@ -85,6 +85,7 @@ Partial Public Class XBROW   ' Form
         Else
             Now항목코드 = dao.DbAppend(tb검색.Text)
         End If
+        dao.Dispose()
 
         Now신규항목코드 = Now항목코드
 
@@ -109,6 +110,8 @@ Partial Public Class XBROW   ' Form
 
                     dapt1.Update(dataT1)
                 Catch e As Exception
+                    p추가취소 = True
+                    F거래처삭제(Now항목코드)
                     F거래처추가 = False
 
                     Exit Function
@@ -149,10 +152,11 @@ Partial Public Class XBROW   ' Form
             Else
                 p추가취소 = True
                 F거래처삭제(Now항목코드)
+                dao.Dispose()
             End If
-            ' A DialogResult converted to Boolean is returned; when the append yields no code, the
+            ' Whether the dialog ended with OK is returned; when the append yields no code, the
             ' function falls through and returns False.
-            Return dao.DialogResult
+            Return dao.DialogResult = Windows.Forms.DialogResult.OK
         End If
 
     End Function
@@ -164,6 +168,7 @@ Partial Public Class XBROW   ' Form
         ' Employees follow the same flow: append first, then show the editor for the new code, and
         ' delete the record if the user does not press OK.
         Now항목코드 = Dao사원.DbAppend(tb검색.Text)
+        Dao사원.Dispose()
         Now신규항목코드 = Now항목코드
         If Now항목코드 > 0 Then
             Dao사원 = New SAGTnew("", Now항목코드)
@@ -181,8 +186,9 @@ Partial Public Class XBROW   ' Form
             Else
                 p추가취소 = True
                 F사원삭제(Now항목코드)
+                Dao사원.Dispose()
             End If
-            Return Dao사원.DialogResult
+            Return Dao사원.DialogResult = Windows.Forms.DialogResult.OK
         End If
 
     End Function
@@ -212,7 +218,7 @@ Partial Public Class XBROW   ' Form
                 p추가취소 = True
                 F명함삭제(Now항목코드)
             End If
-            Return dao명함정보.DialogResult
+            Return dao명함정보.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Function
 
