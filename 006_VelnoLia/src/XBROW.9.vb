@@ -29,6 +29,7 @@ Partial Public Class XBROW
                 If config.cfgFMEMCODE = 0 Then config.cfgFMEMCODE = 3
                 FAT = config.cfgFMEMCODE
         End Select
+        sql검색 = ""
         Select Case FAT
             Case 1   '  앞어치
                 sql검색 = "DSBS1 LIKE '" & util.drVAL(MSEEK, True)
