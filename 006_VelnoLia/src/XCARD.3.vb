@@ -116,6 +116,7 @@ Partial Public Class XCARD
         ' One connection serves both the lookup and fp자료읽기, and it is closed only after both
         ' finish.
         Dim cn As New OleDbConnection(config.ConnStr) : cn.Open()
+        Try
         If mDate <> "" Then
             Dim str As String, da As OleDbDataAdapter, dt As DataTable
 
@@ -131,7 +132,9 @@ Partial Public Class XCARD
 
         Call fp자료읽기(cn, "")
 
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         If IsShow후처리 Then
             If p수정코드 > 0 Then
