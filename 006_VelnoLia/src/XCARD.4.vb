@@ -7,8 +7,8 @@ Partial Public Class XCARD
 	Inherits System.Windows.Forms.Form
 	
 	''' <summary>
-	''' Checked by the close/query button handler. When True, the first click after loading resets
-	''' the controls and then closes the form immediately.
+	''' Checked by the close/query button handler. When True, a click that resets the controls
+	''' then closes the form immediately.
 	''' </summary>
 	Dim atoo As Boolean
 	Dim atoq As Integer
@@ -106,7 +106,7 @@ Partial Public Class XCARD
             If DTOC4(config.x가상시계, False) <= dr("diDATE4") Then iX가상 = rn
 
             fpS.Cells(rn, atph.pos("diXCODE", True, True)).Text = NullToStr(dr("diXCODE"))
-            fpS.Cells(rn, atph.pos("diNAME", True, True)).Text = NullToNum(dr("diNAME"))
+            fpS.Cells(rn, atph.pos("diNAME", True, True)).Text = NullToStr(dr("diNAME"))
 
             Dim num As Decimal = NullToNum(dr("diTERM"))
 
@@ -142,7 +142,7 @@ Partial Public Class XCARD
             fpS.Cells(rn, atph.pos("diJUMIN2", True, True)).Text = SUBS(NullToStr(dr("diJUMIN")), 26, 10000000)
             fpS.Cells(rn, atph.pos("diISP01", True, True)).Text = NullToStr(dr("diISP01"))
             fpS.Cells(rn, atph.pos("diISP02", True, True)).Text = NullToStr(dr("diISP02"))
-            fpS.Cells(rn, atph.pos("diISP03", True, True)).Text = dr("diISP03")
+            fpS.Cells(rn, atph.pos("diISP03", True, True)).Text = NullToStr(dr("diISP03"))
             fpS.Cells(rn, atph.pos("diISP05", True, True)).Text = NullToNum(dr("diISP05"))
             fpS.Cells(rn, atph.pos("diISP06", True, True)).Text = NullToNum(dr("diISP06"))
             fpS.Cells(rn, atph.pos("diISP07", True, True)).Text = NullToNum(dr("diISP07"))
@@ -263,7 +263,7 @@ Partial Public Class XCARD
     Private Sub atpp(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt종료.Click
         ' The button caption acts as the state. In the first state, a click restores browse mode
         ' and switches the caption. In the other state, a click closes the form.
-        If bt종료.Text = "종료" Then
+        If bt종료.Text <> "종료" Then
             bt추가.Enabled = True
             bt수정.Enabled = True
             bt삭제.Enabled = True
@@ -272,7 +272,7 @@ Partial Public Class XCARD
             bt저장.Enabled = False
             bt승인및취소요청.Enabled = False
             Call 승인버튼색설정()
-            bt종료.Text = "조회"
+            bt종료.Text = "종료"
             fp.Enabled = True
             If atoo Then
                 Me.Close()
