@@ -77,11 +77,15 @@ Partial Public Class XCARD
             Else
                 s2 = 0
                 ' Sums the amount column over every row sharing this date and voucher number,
-                ' including the row being edited. The sum uses the amount still in the grid, not
-                ' the new one. Example: rows holding 30,000 and 20,000 give s2 = 50,000.
+                ' including the row being edited. For the row being edited, the sum uses the new
+                ' amount from the input box. Example: rows holding 30,000 and 20,000 give s2 = 50,000.
                 For i = 0 To fpS.RowCount - 1
                     If s1Date = SUBS(fpS.Cells(i, pos.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3779804), True, True)).Text, 3, 8) And n1JunNo = drVAL(fpS.Cells(i, pos.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3779816), True, True)).Text, True) Then
-                        s2 += drVAL(fpS.Cells(i, pos.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3779828), True, True)).Text, True)
+                        If i = i2 Then
+                            s2 += drVAL(tb승인금액.Text, True)
+                        Else
+                            s2 += drVAL(fpS.Cells(i, pos.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3779828), True, True)).Text, True)
+                        End If
                     End If
                 Next
                 Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(ConnStr)
