@@ -82,9 +82,9 @@ Partial Public Class XCARD
 
             If fpS.Cells(rNum, atph.pos("매출등록번호", True, True)).Text <> "" Then
 
-                ' The number here comes from the 승인일자 cell. When it is positive and 접수번호 is blank,
+                ' The number here comes from the 매출등록번호 cell. When it is positive and 접수번호 is blank,
                 ' it is copied into 접수번호 before that cell is read into the parameter below.
-                R매출등록번호 = CInt(util.drVAL(fpS.Cells(rNum, atph.pos("승인일자", True, True)).Text, True))
+                R매출등록번호 = CInt(util.drVAL(fpS.Cells(rNum, atph.pos("매출등록번호", True, True)).Text, True))
                 If R매출등록번호 > 0 Then
                     If fpS.Cells(rNum, atph.pos("접수번호", True, True)).Text.Trim = "" Then
                         fpS.Cells(rNum, atph.pos("접수번호", True, True)).Text = R매출등록번호
