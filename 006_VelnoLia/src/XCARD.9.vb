@@ -310,18 +310,21 @@ Partial Public Class XCARD
                 Dim cmd As OleDb.OleDbCommand
 
                 conn.Open()
-                cmd = conn.CreateCommand
-                ' Every buy row with this slip number is updated. The new number is passed as a
-                ' parameter, and the slip number is concatenated into the text.
-                cmd.CommandText = "update buy set 사업자등록번호=? where 전표번호=" & 전표번호
-                cmd.Parameters.AddWithValue("@사업자등록번호", 사업자)
+                Try
+                    cmd = conn.CreateCommand
+                    ' Every buy row with this slip number is updated. The new number is passed as a
+                    ' parameter, and the slip number is concatenated into the text.
+                    cmd.CommandText = "update buy set 사업자등록번호=? where 전표번호=" & 전표번호
+                    cmd.Parameters.AddWithValue("@사업자등록번호", 사업자)
 
 
-                cmd.ExecuteNonQuery()
+                    cmd.ExecuteNonQuery()
 
-                로그작업(conn, 전표일자)
-                ' Closed only after 로그작업 has used the same open connection with the slip date.
-                conn.Close()
+                    로그작업(conn, 전표일자)
+                Finally
+                    ' Closed only after 로그작업 has used the same open connection with the slip date.
+                    conn.Close()
+                End Try
 
             End If
 
