@@ -69,10 +69,10 @@ Partial Public Class XCARD
 
         '할부개월수
         Dim field할부개월수 As Integer = drVAL(fpS.Cells(rowi, fpU.pos("할부개월수", True, True)).Text, True)
-        ' The stored month count maps to a list index one lower, so 3 months selects index 2.
-        ' Both 0 and 1 month end up at index 0.
+        ' The stored month count is its list index, so 3 months selects index 3 ("03개월").
+        ' 0 months selects index 0 (일시).
         If field할부개월수 > 0 Then
-            cb할부개월수.SelectedIndex = field할부개월수 - 1
+            cb할부개월수.SelectedIndex = field할부개월수
         Else
             cb할부개월수.SelectedIndex = 0
         End If

@@ -634,7 +634,7 @@ Partial Public Class XCARD
         'cb할부개월수
         '
         Me.cb할부개월수.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cb할부개월수.Items.AddRange(New Object() {"일시", "01개월", "02개월", "03개월", "04개월", "05개월", "07개월", "08개월", "09개월", "10개월", "11개월", "12개월"})
+        Me.cb할부개월수.Items.AddRange(New Object() {"일시", "01개월", "02개월", "03개월", "04개월", "05개월", "06개월", "07개월", "08개월", "09개월", "10개월", "11개월", "12개월"})
         Me.cb할부개월수.Location = New System.Drawing.Point(9, 98)
         Me.cb할부개월수.MaxDropDownItems = 20
         Me.cb할부개월수.Name = "cb할부개월수"
