@@ -475,7 +475,7 @@ Partial Public Class XMEMO
 
                         '''H 이하 창상태일괄 업데이트. 이 초를 쉬지 않으면 복수의 창이 생성될 수 있다.//위 if문때문에 이후 "편지지창"이 아님
                         XMEMO_오픈된상태(XMEMO본문i)(2) = "디폴트 page"
-                        XMEMO_오픈된상태(XMEMO본문i)(3) = "디폴트 page"
+                        XMEMO_오픈된상태(XMEMO본문i)(3) = ""
 
                         FlashWindow(CInt(SVfm.Handle), 2)
                 End Select
