@@ -19,8 +19,8 @@ Partial Public Class XMEMO
     ''' </summary>
     Private Sub atxl(ByVal a As Object, ByVal b As EventArgs) Handles bt삭제.Click
         Dim 삭제번호들 As New ArrayList
-        ' An empty shared sheet ends the handler here, before the personal sheet is looked at.
-        If fps대화.RowCount = 0 Then Exit Sub
+        ' The handler ends here only when both the shared and the personal sheet are empty.
+        If fps대화.RowCount = 0 AndAlso Fps개인메모.RowCount = 0 Then Exit Sub
 
         Dim X As System.Data.OleDb.OleDbCommand
         Dim CONN As OleDbConnection
@@ -185,7 +185,7 @@ Partial Public Class XMEMO
     ''' Shared, so other forms call it without this form's instance data. An open memo with size
     ''' "본문" gets a fresh window that replaces its stored form; otherwise the stored window is
     ''' restored and flashed; an unknown memo gets a new window appended to all three lists. Any
-    ''' exception returns False without a report.
+    ''' exception is reported and returns False.
     ''' </summary>
     Public Shared Function XMEMO등록(ByVal autokey본문 As Integer, ByVal p객체요청 As String) As Boolean
         '0. 주의)  ★★★ By_other_TalkRequest 임을 조심하라.....다른 화면에서 실행된다.
@@ -243,7 +243,7 @@ Partial Public Class XMEMO
                         xf.WindowState = FormWindowState.Normal
                         xf.Focus()
                         util.FlashWindow(xf.Handle.ToInt32, 2)
-                        config.XMEMO_오픈된상태(Xi)(3) = "창오픈"
+                        config.XMEMO_오픈된상태(Xi)(4) = "창오픈"
                     Else
                         '화면이 열린 상태의 작성팝업....
                         If p객체요청 = "talk조작" Then
@@ -257,7 +257,7 @@ Partial Public Class XMEMO
                         f2.WindowState = FormWindowState.Normal
                         f2.Focus()
                         util.FlashWindow(f2.Handle.ToInt32, 2)
-                        config.XMEMO_오픈된상태(Xi)(3) = "창오픈"
+                        config.XMEMO_오픈된상태(Xi)(4) = "창오픈"
                     End If
                 End If
             Else
@@ -286,6 +286,7 @@ Partial Public Class XMEMO
                 End If
             End If
         Catch EX As Exception
+            util.F에러리포트("On XMEMO등록... " & EX.Message, "", False)
             Return False
         End Try
 
@@ -300,9 +301,9 @@ Partial Public Class XMEMO
             config.XMEMO_editNew_Resize이벤트금지 = True
             Dim i As Integer
             For i = 0 To config.XMEMO_오픈된상태.Count - 1
-                ' Entries whose state slot reads "창오픈" are treated as XMEMO_editNew windows, all
+                ' Entries whose stored form is an XMEMO_editNew are treated as editor windows, all
                 ' others as xMEMO_talk windows.
-                If config.XMEMO_오픈된상태(i)(4) = "창오픈" Then
+                If TypeOf config.XMEMO_오픈된Form(i) Is XMEMO_editNew Then
                     Dim xf As XMEMO_editNew = CType(config.XMEMO_오픈된Form(i), XMEMO_editNew)  '창화면 호출
                     ' In the emergency mode the editor is also released from staying on top and
                     ' from its fixed frame before it is minimized.
