@@ -119,8 +119,8 @@ Public Class XMEMO_Invite
         Array.Sort(n_Info)
         For i As Integer = 0 To n_Info.Length - 1
             If n_Info(i) IsNot Nothing Then
-                ' Names of one character are not listed.
-                If n_Info(i).Length > 1 Then
+                ' The empty piece after the trailing "|" is not listed.
+                If n_Info(i).Length > 0 Then
                     Fp그룹S.RowCount += 1
                     vRowNow = Fp그룹S.RowCount - 1
                     Fp그룹S.Cells(vRowNow, 0).Text = n_Info(i)
@@ -422,12 +422,9 @@ Public Class XMEMO_Invite
         ' When editing, the old name is passed to util.STRT with its "|" so it is not listed twice
         ' after re-appending.
         If c추가상태 = False AndAlso c선택그룹 <> "" Then  '수정인경우 기존그룹명칭삭제.
-            vCfgInfo = util.STRT(vCfgInfo, c선택그룹 & "|", "")
+            vCfgInfo = util.STRT("|" & vCfgInfo, "|" & c선택그룹 & "|", "|").Substring(1)
         End If
 
-
-        ' The name is appended at the end; F그룹보기 sorts on display.
-        util.cfg("Invite_Group", vCfgInfo & tb그룹명칭.Text & "|")
 
 
         Dim v선택사용자 As String = ""
@@ -443,6 +440,9 @@ Public Class XMEMO_Invite
             MsgBox("추가하거나 수정하고자하는 멤버를 선택하세요!", MsgBoxStyle.Critical, "멤버 선택")
             Exit Sub
         End If
+
+        ' The name is appended at the end; F그룹보기 sorts on display.
+        util.cfg("Invite_Group", vCfgInfo & tb그룹명칭.Text & "|")
 
 
         util.cfg("Invite_Group_" & tb그룹명칭.Text, v선택사용자)
@@ -469,6 +469,7 @@ Public Class XMEMO_Invite
         End If
 
         Dim vSelect접속자 As Integer = Fp그룹S.ActiveRowIndex
+        If Fp그룹S.Cells(vSelect접속자, 0).Text = "__개인" Then Exit Sub
         c선택그룹 = Fp그룹S.Cells(vSelect접속자, 0).Text
         tb그룹명칭.Text = Fp그룹S.Cells(vSelect접속자, 0).Text
 
@@ -499,7 +500,7 @@ Public Class XMEMO_Invite
 
         cfgInfo = util.cfgRead("Invite_Group", "")
 
-        util.cfg("Invite_Group", util.STRT(cfgInfo, c그룹명칭 & "|", ""))
+        util.cfg("Invite_Group", util.STRT("|" & cfgInfo, "|" & c그룹명칭 & "|", "|").Substring(1))
 
         F그룹보기()
     End Sub
