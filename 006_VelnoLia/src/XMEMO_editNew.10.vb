@@ -169,7 +169,7 @@ Partial Public Class XMEMO_editNew
             ' Each index ik is looked up in strArr, and the scan stops at the first match, keeping
             ' the text before it; with no match, 156 keeps the whole remainder.
             For ik As Integer = 0 To (선택파일.Length - 1)
-                포지션 = Array.IndexOf(strArr, SUBS(선택파일, ik, 1))
+                포지션 = Array.FindIndex(strArr, Function(w) SUBS(선택파일, ik, w.Length) = w)
                 If 포지션 > -1 Then
                     선택단어 = SUBS(선택파일, 1, ik - 1)
                     Exit For
@@ -195,7 +195,7 @@ Partial Public Class XMEMO_editNew
                 ' Moves the active cell to row 0 in the This column, then scrolls row MNO to the
                 ' top.
                 fpS.SetActiveCell(0, fp관리.pos("This", True, True))
-                fp.ShowRow(MNO, 0, VerticalPosition.Top)
+                fp.ShowRow(0, MNO, VerticalPosition.Top)
             Case "확장행선택"
                 F확장행선택효과()
             Case "모두닫기"
