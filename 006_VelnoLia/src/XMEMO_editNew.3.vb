@@ -168,6 +168,7 @@ Partial Public Class XMEMO_editNew
         Try
             Using ms As New MemoryStream(audj, 0, audj.Length)
                 ms.Write(audj, 0, audj.Length)
+                ms.Position = 0
                 img = Image.FromStream(ms, True)
             End Using
             sFile = config.XDIR & "" & autokey & ""
@@ -341,7 +342,7 @@ Partial Public Class XMEMO_editNew
         If Not (sReplies = audu) Or Not (sAll = audv) Then
             auix(bNoAlert, bFlag)
             If auei AndAlso Not bNoAlert Then
-                If aued <> config.xID AndAlso sReplies <> audu Then
+                If auee <> config.xID AndAlso sReplies <> audu Then
                     auda = True
                 End If
                 audb = True
