@@ -72,10 +72,11 @@ Partial Public Class XMEMO_editNew
             ' Nothing instead of stopping the save.
             Using M As New System.IO.MemoryStream(audn, 0, audn.Length)
                 M.Write(audn, 0, audn.Length)
-                imgtmp = Image.FromStream(M, True)
+                Dim srcImg As Image = Image.FromStream(M, True)
                 ' Scales the photo to a fixed 77x60 before it is encoded as JPEG for the thumbnail
                 ' column.
-                imgtmp = XMEMO.ResizeImage(imgtmp, New Size(77, 60), False)
+                imgtmp = XMEMO.ResizeImage(srcImg, New Size(77, 60), False)
+                If srcImg IsNot imgtmp Then srcImg.Dispose()
             End Using
 
             Dim M2 As New System.IO.MemoryStream
@@ -84,6 +85,8 @@ Partial Public Class XMEMO_editNew
             thumbnail = M2.GetBuffer()
         Catch ex As Exception
             thumbnail = Nothing
+        Finally
+            If imgtmp IsNot Nothing Then imgtmp.Dispose()
         End Try
 
         ' The photo is decoded before the transaction starts, so a bad image can only drop the
@@ -293,9 +296,10 @@ Partial Public Class XMEMO_editNew
                         End If
                     Next
             End Select
-            config.XMEMO_editNew_Resize이벤트금지 = False
         Catch e2 As Exception
             util.F에러리포트(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812016) & e2.Message, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812074), False)
+        Finally
+            config.XMEMO_editNew_Resize이벤트금지 = False
         End Try
     End Sub
 
