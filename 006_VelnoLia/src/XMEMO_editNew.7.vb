@@ -121,6 +121,7 @@ Partial Public Class XMEMO_editNew
 		Dim ts덧글작성문 As String = "INSERT INTO X (xID, 일자, 속성, 대화상대자, PArkey) VALUES (?, ?, ?, ?, ?)"
 
 		Dim tcmd As OleDb.OleDbCommand
+		Dim t이전autokey As Integer = autokey
 		Try
 			cn.Open()
 			tcmd = cn.CreateCommand
@@ -197,19 +198,22 @@ Partial Public Class XMEMO_editNew
 				tcmd.ExecuteNonQuery()
 
 				tb본문.Text = ts본문
+			End If
+			' The memo row and its reply row are committed together; any failure rolls both back
+			' and returns before the title and menus are updated.
+			ittoken.Commit()
+			If t이전autokey = 0 Then
 				' Only a newly created memo is registered in the shared open-memo lists, with one
 				' entry added to each list.
 				XMEMO_오픈된autokey.Add(autokey)
 				XMEMO_오픈된Form.Add(Me)
 				XMEMO_오픈된상태.Add(New Object() {Nothing, autokey, PIXELSIZE, PIXELSIZE, False})
 			End If
-			' The memo row and its reply row are committed together; any failure rolls both back
-			' and returns before the title and menus are updated.
-			ittoken.Commit()
 		Catch ex As Exception
 			If ittoken IsNot Nothing Then
 				ittoken.Rollback()
 			End If
+			autokey = t이전autokey
 			MsgBox("데이베이스에 문제가 있기때문에 대화를 시작할 수 없습니다.")
 			Return
 		Finally
@@ -267,9 +271,9 @@ Partial Public Class XMEMO_editNew
 		If aueb.Trim() <> "" Then
 			' Removes every "/" and then drops the final character before showing the text, so
 			' "a/b;" is shown as "ab".
-			aueb = util.STRT(aueb, "/", "")
-			aueb = util.SUBS(aueb, 1, aueb.Length - 1)
-			MsgBox(aueb, MsgBoxStyle.Information, "X STAR")
+			Dim ts읽은사용자 As String = util.STRT(aueb, "/", "")
+			ts읽은사용자 = util.SUBS(ts읽은사용자, 1, ts읽은사용자.Length - 1)
+			MsgBox(ts읽은사용자, MsgBoxStyle.Information, "X STAR")
 		End If
 	End Sub
 
