@@ -227,7 +227,7 @@ Partial Public Class XMEMO_editNew
                     ' that matches none of the three kinds leaves the body cell blank.
                     Dim aName As String = util.drLEFT(row_DDL!GubunName, 6)
 
-                    If aName = "일정보존" Then
+                    If aName.StartsWith("일정보존", StringComparison.Ordinal) Then
                         fpS.Cells(aiRow, printColumns.pos("구분", True, True)).ColumnSpan = 1
                         fpS.Cells(aiRow, printColumns.pos("본문", True, True)).Text = row_DDL("내용")
                         fpS.Cells(aiRow, printColumns.pos("작성자", True, True)).Text = row_DDL("DayNum")
@@ -240,7 +240,7 @@ Partial Public Class XMEMO_editNew
                         fpS.Cells(aiRow, printColumns.pos("일자", True, True)).CellType = xButtunSendBtn
                         fpS.Cells(aiRow, printColumns.pos("일자", True, True)).Note = "04!열기!"
                         fpS.Cells(aiRow, printColumns.pos("일자", True, True)).HorizontalAlignment = CellHorizontalAlignment.Center
-                    ElseIf aName = "첨부파일" Then
+                    ElseIf aName.StartsWith("첨부파일", StringComparison.Ordinal) Then
                         fpS.Cells(aiRow, printColumns.pos("구분", True, True)).ColumnSpan = 1
                         ' The body takes GubunName from position 8, with a length large enough to
                         ' reach the end of any name, so the kind prefix is left out.
@@ -256,7 +256,10 @@ Partial Public Class XMEMO_editNew
                             Dim b As Byte() = imageTable.DefaultView(idx2)("내용")
                             Using ms As New System.IO.MemoryStream(b, 0, b.Length)
                                 ms.Write(b, 0, b.Length)
-                                img3 = System.Drawing.Image.FromStream(ms, True)
+                                ms.Position = 0
+                                Using srcImg As System.Drawing.Image = System.Drawing.Image.FromStream(ms, True)
+                                    img3 = New System.Drawing.Bitmap(srcImg)
+                                End Using
                             End Using
 
                             ' The "읽기" text and the "06!첨부읽기!" tag are set only after decoding
@@ -275,7 +278,7 @@ Partial Public Class XMEMO_editNew
                         End Try
                         fpS.Cells(aiRow, printColumns.pos("일자", True, True)).CellType = xButtunSendBtn
                         fpS.Cells(aiRow, printColumns.pos("일자", True, True)).HorizontalAlignment = CellHorizontalAlignment.Center
-                    ElseIf aName = "작성자지정" Then
+                    ElseIf aName.StartsWith("작성자지정", StringComparison.Ordinal) Then
                         ' The assigned name is always shown, but the release button appears only
                         ' when config.xID equals the row's ID; for any other ID the text appears
                         ' without the button.
@@ -307,7 +310,7 @@ Partial Public Class XMEMO_editNew
             ' cut back to aiRow + 1 rows; the decrement then drops the last row, which is the
             ' trailing spacer.
             If aiRow < fpS.RowCount - 1 Then fpS.RowCount = aiRow + 1
-            fpS.RowCount -= 1 '행삭제
+            If fpS.RowCount > 0 Then fpS.RowCount -= 1 '행삭제
             ' The preview handler is called directly with a new sender and new event arguments so
             ' that it redraws from the refilled sheet.
             Call ShowPrintPreview(New Object, New System.EventArgs)
