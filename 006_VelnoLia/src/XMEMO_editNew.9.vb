@@ -163,10 +163,10 @@ Partial Public Class XMEMO_editNew
 
         If flg_loading = False Then Exit Sub
 
-        ' The new VA width is derived from the control width minus VA's current width minus 20.
-        ' With fp 500 wide and VA 300, VA becomes 180. A result of 20 or less leaves the width
+        ' The new VA width is derived from the control width minus VA1's width minus 20.
+        ' With fp 500 wide and VA1 300, VA becomes 180. A result of 20 or less leaves the width
         ' unchanged.
-        Dim i As Integer = fp.Width - fpS.Columns(fpUtil.pos("VA", True, True)).Width - 20
+        Dim i As Integer = fp.Width - fpS.Columns(fpUtil.pos("VA1", True, True)).Width - 20
         If i > 20 Then fpS.Columns(fpUtil.pos("VA", True, True)).Width = i
 
     End Sub
@@ -385,9 +385,9 @@ Partial Public Class XMEMO_editNew
         Next
 
         ' Removes the extra pane that an earlier pass may have added, so each resize starts from a
-        ' single pane. If the pin option is off, the index read from config is used as it is.
+        ' single pane. If the pin option is off, that single pane, viewport 0, is used.
         fp.RemoveViewport(1, 2)
-        Me.nViewport = util.IntIF(util.cfgRead("확인상단고정", "", "") = "1", 0, 1)
+        Me.nViewport = 0
 
         If Me.ctm본문공지글상단고정.Checked Then
 
@@ -435,11 +435,11 @@ Partial Public Class XMEMO_editNew
 
     ''' <summary>
     ''' Reports through its ByRef arguments. The bottom flag is True when either viewport's bottom
-    ''' row equals RowCount. The top flag is True when viewport 1's bottom row is 0 or less.
+    ''' row equals RowCount - 1. The top flag is True when viewport 1's bottom row is 0 or less.
     ''' </summary>
     Private Sub fp_비활성상태일때_제외(ByRef flg_하단으로이동 As Boolean, ByRef flg_상단으로이동 As Boolean)
 
-        If Me.fp.GetViewportBottomRow(0) = Me.fpS.RowCount Or Me.fp.GetViewportBottomRow(1) = Me.fpS.RowCount Then
+        If Me.fp.GetViewportBottomRow(0) = Me.fpS.RowCount - 1 Or Me.fp.GetViewportBottomRow(1) = Me.fpS.RowCount - 1 Then
             flg_하단으로이동 = True
         Else
             flg_하단으로이동 = False
