@@ -118,14 +118,17 @@ Partial Public Class XORDER
             tmcmd.Parameters.AddWithValue("상호", auug)
             tmcmd.ExecuteNonQuery()
 
-            tmcmd.CommandText = "UPDATE SGTPE SET 일번 = " & R & ",상호 = ?,거래처명= ? WHERE SERIAL = "
+            tmcmd.CommandText = "UPDATE SGTPE SET 일번 = " & R & ",상호 = ?,거래처명= ? WHERE SERIAL = ?"
             tmcmd.Parameters.Clear()
             tmcmd.Parameters.AddWithValue("상호", auug)
             tmcmd.Parameters.AddWithValue("거래처명", nSn)
+            tmcmd.Parameters.AddWithValue("SERIAL", nSerial)
             tmcmd.ExecuteNonQuery()
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Db.Close()
         End Try
         ' auvh gets the menu's sender and e, and runs whether or not an update failed.
         auvh(sender, e)
