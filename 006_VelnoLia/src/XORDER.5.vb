@@ -37,8 +37,8 @@ Partial Public Class XORDER
             .Cells(nRow, auua.pos("청구금액")).Text = ""
             .Cells(nRow, auua.pos("총금액")).Text = drv("InAmt")
             .Cells(nRow, auua.pos("입고처리")).Text = NullToNum(drv("inuse"))
-            .Cells(nRow, auua.pos("담당사원")).Text = drv("empname")
-            .Cells(nRow, auua.pos("입고처리일자")).Text = drv("intime")
+            .Cells(nRow, auua.pos("담당사원")).Text = NullToStr(drv("empname"))
+            .Cells(nRow, auua.pos("입고처리일자")).Text = NullToStr(drv("intime"))
             .Cells(nRow, auua.pos("전표일련번호")).Text = NullToNum(drv("Jinum"))
             .Cells(nRow, auua.pos("suju_code")).Text = NullToNum(drv("suju_code"))
             .Cells(nRow, auua.pos("suju_seq")).Text = NullToNum(drv("suju_seq"))
@@ -139,7 +139,7 @@ Partial Public Class XORDER
         ' centred, and the wrap flag is reset. On a miss, a message is shown and the wrap flag is
         ' set.
         If Find행 > -1 And Find열 > -1 Then
-            fpS.RemoveSelection(0, 0, fpS.RowCount - 1, fpS.ColumnCount - 1)
+            fpS.RemoveSelection(0, 0, fpS.RowCount, fpS.ColumnCount)
             fpS.SetActiveCell(Find행, Find열)
             fpS.AddSelection(Find행, Find열, 1, 1)
             fp.ShowRow(0, Find행, FarPoint.Win.Spread.VerticalPosition.Center)
@@ -212,6 +212,7 @@ Partial Public Class XORDER
                 strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("발주번호"), True, System.Collections.Comparer.Default)
                 strsort(2) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
             Case 6
+                ReDim strsort(1)
                 strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("약국명"), True, System.Collections.Comparer.Default)
                 strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
             Case 7 '발주일
@@ -275,6 +276,7 @@ Partial Public Class XORDER
             ' mode calls only auvu().
             If ck건별조회.Checked Then auvu() Else auur() : auut("")
         End If
+        Item.Dispose()
         tm온라인주문신청.Start()
     End Sub
     ''' <summary>
@@ -302,6 +304,7 @@ Partial Public Class XORDER
             ' auur() followed by auut("").
             If ck건별조회.Checked Then auvu() Else auur() : auut("")
         End If
+        Item.Dispose()
         tm온라인주문신청.Start()
     End Sub
 End Class
