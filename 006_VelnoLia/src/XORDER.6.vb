@@ -204,9 +204,11 @@ Partial Public Class XORDER
 
         For i = 0 To fpS.RowCount - 1
             If fpS.Cells(i, auua.pos("선택", True, True)).Value = True Then
-                주문번호 = fpS.Cells(i, auua.pos("주문번호", True, True)).Text
-                iROW.Add(주문번호)
-                강제완료수 = 강제완료수 + 1
+                주문번호 = drVAL(fpS.Cells(i, auua.pos("주문번호", True, True)).Text, True)
+                If 주문번호 > 0 Then
+                    iROW.Add(주문번호)
+                    강제완료수 = 강제완료수 + 1
+                End If
             End If
         Next
 
