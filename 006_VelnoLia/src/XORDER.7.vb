@@ -148,16 +148,16 @@ Partial Public Class XORDER
             ' With no match, the row is written straight to the database through oleCmd, not
             ' into uuuIfsmsm.
             If uuuIfsmsm.DefaultView.Count = 0 Then
-                oleCmd.CommandText = "insert into tmsmd" & msmdSuffix & " (smsmdno,?" &
-                                                    ",ndocno,?" &
-                                                    ",cdocno,?" &
-                                                    ",ntaxbalno,?" &
-                                                    ",taxbaldate,?" &
-                                                    ",taxbaljako,?" &
-                                                    ",taxbalizaja,?" &
-                                                    "," & uIfsprc & "," & uIfsamt & ",?" &
-                                                    ",igubun,?,stbalmd,?" &
-                                                    ")"
+                oleCmd.CommandText = "insert into tmsmd" & msmdSuffix & " (smsmdno" &
+                                                    ",ndocno" &
+                                                    ",cdocno" &
+                                                    ",ntaxbalno" &
+                                                    ",taxbaldate" &
+                                                    ",taxbaljako" &
+                                                    ",taxbalizaja" &
+                                                    ",itbalprc,itbaliam,itaxbalno" &
+                                                    ",igubun,stbalmd" &
+                                                    ") values (?,?,?,?,?,?,?," & uIfsprc & "," & uIfsamt & ",?,?,?)"
                 ' OleDb binds parameters by position, so the AddWithValue calls must keep the
                 ' same order as the ? marks.
                 oleCmd.Parameters.Clear()
@@ -218,6 +218,7 @@ whocare:
                 uuuIfsmsm.DefaultView.RowFilter = "nbalsukss=" & auti & " and nbalsukst=" & uIfsmsmdsD
             End If
             If (config.svFS_BALJU = 2) And (재발주uifiorderfkey = 0) Then GoTo miao
+            If uuuIfsmsm.DefaultView.Count = 0 Then GoTo miao
             ' The first match keeps the totals. For example, with itbaliamD zeroed to 0,
             ' source itbalsomeS 4 makes it 4, and a second source row with 3 that matches the
             ' same target makes it 7.
@@ -272,27 +273,32 @@ miao:
             If uifidocno2 > 0 Then
                 ' Price, amount and key go into the SQL text as numbers. ndocno receives the
                 ' source ntaxbalno and cdocno the source itbalmt, both bound by position
-                ' below.
+                ' below, followed by the where's itaxbalno and key.
                 If (config.svFS_BALJU = 2) And (재발주uifiorderfkey > 0) Then
                     oleCmd.CommandText = "update tmsmd" & msmdSuffix & " set " &
                                               "ndocno=?" &
                                               ",cdocno=?" &
-                                              ",itbalprc=" & uIfsprc & ",itbaliam=" & uIfsamt & ",iorderfkey=" & uifidocno2
+                                              ",itbalprc=" & uIfsprc & ",itbaliam=" & uIfsamt & ",iorderfkey=" & uifidocno2 &
+                                              " where itaxbalno=? and iorderfkey=?"
                 ElseIf (config.svFS_BALJU = 2) Then
                     oleCmd.CommandText = "update tmsmd" & msmdSuffix & " set " &
                                              "ndocno=?" &
                                              ",cdocno=?" &
-                                             ",itbalprc=" & uIfsprc & ",itbaliam=" & uIfsamt & ",nbalsukss=" & auti & ",iorderfkey=" & uifidocno2
+                                             ",itbalprc=" & uIfsprc & ",itbaliam=" & uIfsamt & ",nbalsukss=" & auti & ",iorderfkey=" & uifidocno2 &
+                                             " where itaxbalno=? and iorderfkey=?"
                 Else
                     oleCmd.CommandText = "update tmsmd" & msmdSuffix & " set " &
                                               "ndocno=?" &
                                               ",cdocno=?" &
-                                              ",itbalprc=" & uIfsprc & ",itbaliam=" & uIfsamt & ",iorderfkey=" & uifidocno2
+                                              ",itbalprc=" & uIfsprc & ",itbaliam=" & uIfsamt & ",iorderfkey=" & uifidocno2 &
+                                              " where itaxbalno=? and autm=?"
                 End If
 
                 oleCmd.Parameters.Clear()
                 oleCmd.Parameters.AddWithValue("?", 모라toElse)
                 oleCmd.Parameters.AddWithValue("?", uIfsmsmt)
+                oleCmd.Parameters.AddWithValue("?", sbalsing)
+                oleCmd.Parameters.AddWithValue("?", uifidocno2)
                 oleCmd.ExecuteNonQuery()
 
                 ' The parameters are cleared because the delete has no placeholders, and
