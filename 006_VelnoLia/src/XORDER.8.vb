@@ -356,6 +356,7 @@ Partial Public Class XORDER
         Dim sSql, sWhere As String
         Dim mda As OleDbDataAdapter
 
+        Try
         conn.Open()
 
         For L = 0 To sDate.Count - 1
@@ -409,6 +410,11 @@ Partial Public Class XORDER
         ' Re-runs the mode handler, which requeries both grids once the form has loaded.
         ck건별조회_CheckedChanged(sender, e)
         Me.Cursor = Cursors.Arrow
+        Finally
+            If xRS IsNot Nothing AndAlso Not xRS.IsClosed Then xRS.Close()
+            conn.Close()
+            Me.Cursor = Cursors.Arrow
+        End Try
 
     End Sub
     ''' <summary>
