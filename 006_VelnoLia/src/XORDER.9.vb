@@ -18,8 +18,8 @@ Partial Public Class XORDER
     Private auuk As String
     Private Sub auvz(ByVal orderNos As ArrayList, ByVal orderKeys As ArrayList, ByVal onlineNos As ArrayList, ByVal custIds As ArrayList, ByVal patientIds As ArrayList, _
                      ByVal vatFlag As Boolean, ByVal kindFlag As Boolean)
-        ' The wait cursor is set before any work and only put back at the end of the method, so it
-        ' is not restored if an exception escapes.
+        ' The wait cursor is set before any work and put back in the Finally block at the end of
+        ' the method.
         Me.Cursor = Cursors.WaitCursor
         Dim conn As New OleDbConnection(ConnStr)
         Dim slip1, slip2 As String, idx, appliedCount As Integer
@@ -37,6 +37,7 @@ Partial Public Class XORDER
         ' The numeric online order number is kept in auuh to find the OJHEADNO header below.
         auuh = CInt(drVAL(onlineNoText, True))
         idList = ""
+        Try
         conn.Open()
         ' Builds one placeholder per patient. Three patients give "?,?,?," and the trim below
         ' turns that into "?,?,?".
@@ -58,8 +59,7 @@ Partial Public Class XORDER
         ' auui and autg are reset on every call; autg is overwritten per row later in auwa.
         auui = 0
         autg = 0 '공동:0
-        ' When no XORDERS row matches, nothing is written, but the message below still reports the
-        ' patient count.
+        ' When no XORDERS row matches, nothing is written, and the message below reports 0.
         If auuj.Rows.Count > 0 Then
             FpGTITS_전표(conn)
             auud = conn.CreateCommand
@@ -85,13 +85,16 @@ Partial Public Class XORDER
         End If
 
         conn.Close()
-        ' Reports patientIds.Count, not appliedCount, so the number shown is the number of
-        ' patients passed in.
-        MsgBox(CStr(patientIds.Count) & "건을 온라인수주적용")
+        ' Reports the ticked rows (patientIds.Count, the count the caller asked about) when the
+        ' slip was applied, and 0 when nothing was applied.
+        MsgBox(CStr(IIf(appliedCount > 0, patientIds.Count, 0)) & "건을 온라인수주적용")
         ' ck건별조회_CheckedChanged is called with a new Object and empty EventArgs as its sender arguments after the
         ' connection is closed.
         ck건별조회_CheckedChanged(New Object, New EventArgs)
+        Finally
+        conn.Close()
         Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
     ''' <summary>
     ''' Turns the loaded XORDERS rows into a new inbound slip. It numbers the slip, optionally
