@@ -66,12 +66,13 @@ Public Class XORDERedit
     Dim is로딩 As Boolean = False
     Private Sub XORDERedit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If is변경됨 = True Then
-            ' Yes runs the full save, including its validation. No closes without saving. Cancel
-            ' keeps the form open.
+            ' No runs the full save, including its validation, and keeps the form open when the
+            ' save does not complete. Yes closes without saving. Cancel keeps the form open.
             Select Case MsgBox("자료가 변경되었는데, 저장하지않고 종료할까요?", MsgBoxStyle.YesNoCancel, "주의")
-                Case MsgBoxResult.Yes
-                    bt저장_Click(sender, e)
                 Case MsgBoxResult.No
+                    bt저장_Click(sender, e)
+                    If is변경됨 = True Then e.Cancel = True
+                Case MsgBoxResult.Yes
                 Case Else
                     e.Cancel = True
             End Select
@@ -176,7 +177,7 @@ Public Class XORDERedit
         SaOld = Me.fpS.Cells(Row, f.pos("D2003_SC", True, True)).Value
         품목OLD = Me.fpS.Cells(Row, f.pos("D2003_5C", True, True)).Value
 
-        If Me.fpS.Cells(Row, f.pos("D2003_0J", True, True)).Text.Trim = "" Then
+        If Me.fpS.Cells(Row, f.pos("D2003_0N", True, True)).Text.Trim = "" Then
             Me.ck납품예정.Checked = False
         Else
             Me.ck납품예정.Checked = True
@@ -291,6 +292,7 @@ Public Class XORDERedit
 
         Dim 자료번호 As Integer
         Dim clnt As New System.Data.OleDb.OleDbConnection(config.ConnStr)
+        Try
         clnt.Open()
         Dim cmClnt As System.Data.OleDb.OleDbCommand = clnt.CreateCommand
         cmClnt.Parameters.Add("@p1", System.Data.OleDb.OleDbType.VarChar, 8)
@@ -306,9 +308,11 @@ Public Class XORDERedit
         cmClnt.Parameters.Add("@p11", System.Data.OleDb.OleDbType.VarChar, 255)
         cmClnt.Parameters.Add("@p12", System.Data.OleDb.OleDbType.VarChar, 30)
         Dim I As Integer
-        ' Rows are scanned from the top, and the first row with a non-blank order number is
-        ' written. Exit For ends the loop after that single statement.
-        For I = 0 To fpS.RowCount - 1
+        ' Only the row that bt저장_Click wrote is scanned: the new last row when adding, otherwise
+        ' the active row. Exit For ends the loop after that single statement.
+        Dim 저장행 As Integer = fpS.ActiveRowIndex
+        If is추가 Then 저장행 = fpS.RowCount - 1
+        For I = 저장행 To 저장행
             If Me.fpS.Cells(I, f.pos("D2003_0P", True, True)).Text <> "" Then
                 자료번호 = Me.fpS.Cells(I, f.pos("D2003_01", True, True)).Value
                 cmClnt.Parameters("@p1").Value = Me.fpS.Cells(I, f.pos("D2003_0P", True, True)).Text '발주번호
@@ -357,9 +361,11 @@ Public Class XORDERedit
             End If
         Next
 
-        clnt.Close()
+        Finally
+            clnt.Close()
 
-        Cursor = System.Windows.Forms.Cursors.Arrow
+            Cursor = System.Windows.Forms.Cursors.Arrow
+        End Try
 
     End Sub
 
@@ -490,7 +496,7 @@ Public Class XORDERedit
         Me.Close()
     End Sub
 
-    Private Sub tb사원_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb사원.TextChanged, tb거래처.TextChanged, tb품명.TextChanged, tb규격.TextChanged, tb발주수량.TextChanged, tb입고수량.TextChanged, tb미입고량.TextChanged, tb단가.TextChanged, tb비고.TextChanged, bt발주번호.TextChanged
+    Private Sub tb사원_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb사원.TextChanged, tb거래처.TextChanged, tb품명.TextChanged, tb규격.TextChanged, tb발주수량.TextChanged, tb입고수량.TextChanged, tb미입고량.TextChanged, tb단가.TextChanged, tb비고.TextChanged, bt발주번호.TextChanged, tb발주번호.TextChanged
         If is로딩 = False Then Exit Sub
         is변경됨 = True
     End Sub
@@ -501,6 +507,7 @@ Public Class XORDERedit
     End Sub
 
     Private Sub ck납품예정_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck납품예정.CheckedChanged
+        dt납품예정.Enabled = ck납품예정.Checked
         If is로딩 = False Then Exit Sub
         is변경됨 = True
     End Sub
