@@ -297,10 +297,10 @@ Public Class XORDER_RESIST
                     Me.fpS.Cells(I, fp유틸1.pos("pk None", True, True)).Text = .Item("CUST_ID")
                     Me.fpS.Cells(I, fp유틸1.pos("temp None", True, True)).Text = .Item("거래처명")
                     Me.fpS.Cells(I, fp유틸1.pos("check None", True, True)).Text = NullToStr(.Item("CUST_ID"))
-                    Me.fpS.Cells(I, fp유틸1.pos("doit_pw None", True, True)).Text = NullToNum(.Item("doit_pw"))
+                    Me.fpS.Cells(I, fp유틸1.pos("doit_pw None", True, True)).Text = NullToStr(.Item("doit_pw"))
 
                     S = NullToStr(.Item("공지사항_비고2"))
-                    If ORDER_ID검색.Length > 0 And ORDER_ID검색 = S Then
+                    If ORDER_ID검색.Length > 0 And ORDER_ID검색 = NullToStr(.Item("doit_ID")) Then
                         Row지정 = I
                     End If
 
