@@ -306,10 +306,10 @@ Partial Public Class XVAT
             For i = aviw To avix
 
                 ' Rows are kept when occurdat lies between aviu and aviv inclusive, taxtype is
-                ' below 3, and the customer appears as either sanja or chkdrgno.
+                ' below 3 (3 or below under 영세), and the customer appears as either sanja or chkdrgno.
                 sSQL = "select * from xvatdt" & util.cYY(i) & _
                          " a WHERE a.occurdat>='" & aviu & "' and a.occurdat<='" & aviv & "'" & _
-                         " and a.taxtype<3 and (a.sanja=" & avhe & " or a.chkdrgno=" & avhe & ")" & _
+                         " and a.taxtype" & IIf(rd영세.Checked, "<=3", "<3") & " and (a.sanja=" & avhe & " or a.chkdrgno=" & avhe & ")" & _
                          " group by " & sGROUP
 
                 ad = New OleDbDataAdapter(sSQL, con)
@@ -355,16 +355,16 @@ Partial Public Class XVAT
                 ' Because of the ElseIf chain, a row can fill at most one of the first four, while
                 ' SAB_remk always takes the very first row.
                 If MK1 = "" And SANO = 0 And rd과세.Checked Then
-                    MK1 = dv("dvat") + ""
+                    MK1 = dv("dvat") & ""
                 ElseIf ME1 = "" And SANO = 1 And rd면세.Checked Then
-                    ME1 = dv("dvat") + ""
+                    ME1 = dv("dvat") & ""
                 ElseIf EE1 = "" And SANO = 3 And rd영세.Checked Then
-                    EE1 = dv("dvat") + ""
+                    EE1 = dv("dvat") & ""
                 ElseIf Remk = "" And SANO = 0 Then
-                    Remk = dv("dvat") + ""
+                    Remk = dv("dvat") & ""
                 End If
                 If SAB_remk = "" Then
-                    SAB_remk = dv("dvat") + ""
+                    SAB_remk = dv("dvat") & ""
                 End If
                 dv = Nothing
 
