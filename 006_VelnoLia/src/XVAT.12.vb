@@ -110,9 +110,9 @@ Partial Public Class XVAT
                         End If
                         FpS매출.SetActiveCell(stRow, avje)
                     Case avje
-                        ' Within this block, rows 15 and 16 go to the next row's first column.
-                        ' Rows 13 and 14 jump to cell (20, 5).
-                        If stRow >= 15 And stRow <= 17 Then
+                        ' Within this block, rows 13 to 15 go to the next row's first column.
+                        ' Row 16 jumps to cell (20, 5).
+                        If stRow >= 13 And stRow <= 15 Then
                             FpS매출.SetActiveCell(stRow + 1, aviy)
                         Else
                             FpS매출.SetActiveCell(20, 5)
@@ -396,8 +396,8 @@ Partial Public Class XVAT
         xyD = New Date(xxD.Year, xxD.Month, xxD.Day, 23, 59, 59)
         ts = xyD.Subtract(config.x서버시계)
         bt신고마감.Text = "[" & ts.Days & "일" & ts.Hours & "시" & ts.Minutes & "분]" & " 남음"
-        ' The button turns red on days 01 through 16 and black otherwise.
-        If stD <= "25" AndAlso stD <= "16" Then
+        ' The button turns red on days 16 through 25 and black otherwise.
+        If stD <= "25" AndAlso stD >= "16" Then
             bt신고마감.ForeColor = Color.Red
         Else
             bt신고마감.ForeColor = Color.Black
