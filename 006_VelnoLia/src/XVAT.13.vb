@@ -40,7 +40,7 @@ Partial Public Class XVAT
 
         If NTI("21172") Then Exit Sub
 
-        Dim cn As New OleDbConnection(ConnStr)
+        Using cn As New OleDbConnection(ConnStr)
         '#1 연결 열기 
         DBConn(cn, True, False)
 
@@ -81,6 +81,7 @@ Partial Public Class XVAT
             ' Any save failure is shown to the user and is not rethrown.
             MsgBox(ex.Message)
         End Try
+        End Using
 
     End Sub
 
