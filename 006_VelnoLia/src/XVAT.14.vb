@@ -65,10 +65,11 @@ Partial Public Class XVAT
             Exit Sub
         End If
 
-        ' One connection serves every insert; it is closed either on the first failed insert or
-        ' after the loop ends.
+        ' One connection serves every insert; it is closed on the first failed insert, after the
+        ' loop ends, or when reading a row throws.
         cn = New System.Data.OleDb.OleDbConnection(ConnStr)
         cn.Open()
+        Try
         cmd = cn.CreateCommand
         ' OLE DB binds ? placeholders by position, not by name, so the order these parameters are
         ' added must match the column order in the INSERT below. There are 66 columns and 66
@@ -261,6 +262,9 @@ Partial Public Class XVAT
                 MsgBox(n & "건이 입력 되었습니다")
             End If
         End With
+        Finally
+            cn.Close()
+        End Try
 
         ' This call is reached only when every checked row was inserted; every earlier exit skips
         ' it.
