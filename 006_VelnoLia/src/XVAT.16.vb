@@ -75,9 +75,9 @@ Partial Public Class XVAT
             Return False
         End If
 
-        ' A value shorter than 12 characters after trimming blocks the send. The message names
-        ' only the registration number, but the department field is held to the same length.
-        If s매출자사업자등록번호.Trim.Length < 12 Or s매출자소속부서명.Trim.Length < 12 Then
+        ' A value shorter than 12 characters after trimming blocks the send. Only the
+        ' registration number is held to this length.
+        If s매출자사업자등록번호.Trim.Length < 12 Then
             SIGN("XML전송불가 행 " & (행 + 1), 2, "사업자번호가 12자리 미만", True, False, True)
             Return False
         End If
