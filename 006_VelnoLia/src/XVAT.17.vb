@@ -117,7 +117,13 @@ Partial Public Class XVAT
         ' The local connection is used for the work log and the tax host connection for the
         ' UPDATE; both stay open for the whole loop.
         ConnDr.Open()
-        Conn.Open()
+        Try
+            Conn.Open()
+        Catch exErr As Exception
+            ConnDr.Close()
+            MsgBox(exErr.Message, MsgBoxStyle.Critical, "전자세금계산서")
+            Exit Sub
+        End Try
         '// (2) ...   =================================================================================
         Dim Comm As Data.OleDb.OleDbCommand
         Comm = Conn.CreateCommand()
@@ -250,7 +256,13 @@ Partial Public Class XVAT
                 Conn.Open()
                 '-
                 Dim ConnDr As New Data.OleDb.OleDbConnection(config.HostTaxNewConnStr)
-                ConnDr.Open()
+                Try
+                    ConnDr.Open()
+                Catch exErr As Exception
+                    Conn.Close()
+                    MsgBox(exErr.Message, MsgBoxStyle.Critical, "전자세금계산서")
+                    Exit Sub
+                End Try
                 '--
                 Dim CommDr As Data.OleDb.OleDbCommand
                 CommDr = ConnDr.CreateCommand()
@@ -269,17 +281,21 @@ Partial Public Class XVAT
                         ' 전송실패 removes the hcrec row and 승인 or 승인요청중 updates hcimp, both keyed by
                         ' AUTOKEY = 전표번호; 승인시도 and 발행완료 go to Case Else and get only the log
                         ' entry.
-                        Select Case JumSin상태
-                            Case "전송실패", "발행취소진행중", "전송취소실패"
-                                CommDr.CommandText = "delete from hcrec where autokey=" & JumSin전표번호
-                                CommDr.ExecuteNonQuery()
-                            Case "승인", "승인요청중" ' 정의된 기준상태값중에서 다른값을 가질수 있어서 간결하게 구문
-                                ' 전송실패 -> (구문실패) 오토키삭제 -> 발행취소대기(2)중 --> 발행취소완료(4)
-                                CommDr.CommandText = "update hcimp set TR_CODE=2 where AUTOKEY=" & JumSin전표번호
-                                CommDr.ExecuteNonQuery()
-                            Case Else
-                                ' 오토키 생성되지 않은 상태
-                        End Select
+                        Try
+                            Select Case JumSin상태
+                                Case "전송실패", "발행취소진행중", "전송취소실패"
+                                    CommDr.CommandText = "delete from hcrec where autokey=" & JumSin전표번호
+                                    CommDr.ExecuteNonQuery()
+                                Case "승인", "승인요청중" ' 정의된 기준상태값중에서 다른값을 가질수 있어서 간결하게 구문
+                                    ' 전송실패 -> (구문실패) 오토키삭제 -> 발행취소대기(2)중 --> 발행취소완료(4)
+                                    CommDr.CommandText = "update hcimp set TR_CODE=2 where AUTOKEY=" & JumSin전표번호
+                                    CommDr.ExecuteNonQuery()
+                                Case Else
+                                    ' 오토키 생성되지 않은 상태
+                            End Select
+                        Catch exErr As Exception
+                            MsgBox(exErr.Message, MsgBoxStyle.Critical, "전자세금계산서 " & CStr(I + 1))
+                        End Try
                     End If
                 Next
                 ConnDr.Close()
@@ -302,6 +318,7 @@ Partial Public Class XVAT
         Dim frm = New DemoRSA_UpLoad
         ' ShowDialog keeps this form blocked until the upload window is closed.
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
 End Class
