@@ -48,11 +48,12 @@ Partial Public Class XVAT
         Dim OD1 As New OpenFileDialog
         ' The dialog starts in the folder held by XDIR, and only a single file can be chosen.
         OD1.InitialDirectory = XDIR
-        OD1.Filter = "XLS PATES (*.xls)|*.xls,*.xlsx"
+        OD1.Filter = "XLS PATES (*.xls)|*.xls;*.xlsx"
         OD1.Multiselect = False
         If OD1.ShowDialog = DialogResult.OK Then
             strFILE = OD1.FileName
             Me.Cursor = Cursors.WaitCursor
+            Try
 
             ' Four layout forms, one per combination of purchase/sale and 세금계산서/계산서. Their field
             ' tables are what pos searches by name to find a column index for Cells, so every
@@ -363,11 +364,11 @@ Partial Public Class XVAT
                         blSTYP2 = True
                     End If
 
-                    ' Data rows begin at row 6. The loop stops at the first row whose 작성일자 cell is
+                    ' Data rows begin at row 6. The loop stops at the first row whose 일련번호 cell is
                     ' empty, using the column index from the purchase 계산서 layout for every file
                     ' type.
                     For intROW As Integer = 6 To .RowCount - 1
-                        strGrid = STRT(.Cells(intROW, fp_매입계산서.pos("작성일자", True)).Text.Trim, vbStCRLF, "")
+                        strGrid = STRT(.Cells(intROW, fp_매입계산서.pos("일련번호", True)).Text.Trim, vbStCRLF, "").Trim
                         If strGrid.Length = 0 Then
                             Exit For
                         End If
@@ -473,6 +474,7 @@ Partial Public Class XVAT
                 Dim CN1 As New OleDb.OleDbConnection(ConnStr)
                 Dim CMD2 As OleDb.OleDbCommand
                 CN1.Open()
+                Try
                 CMD2 = CN1.CreateCommand
 
                 ' OleDb binds positional ? placeholders in the order parameters were added. The
@@ -611,7 +613,7 @@ Partial Public Class XVAT
                         End If
                         ' This stored value is what the COUNT query compares with on a later
                         ' import, so it decides whether an invoice is skipped.
-                        CMD2.Parameters(":전자계산서메모").Value = .Cells(intROW, prow1.pos("일련번호", True)).Text
+                        CMD2.Parameters(":전자계산서메모").Value = strGrid
                         '20141028
                         CMD2.Parameters(":DARA_MEMO").Value = STRT(VatUtil.sv공급자대체("사업자번호", "", "", False, 0), vbStCRLF, "")
 
@@ -620,7 +622,7 @@ Partial Public Class XVAT
                         ' 예비 is built as business number and workplace number joined by a dash
                         ' when both cells are filled. For example "1234567890" and "0001" give
                         ' "1234567890-0001". Otherwise the business number alone is stored.
-                        If .Cells(intROW, prow1.pos("사업자번호1", True)).Text.Trim <> "" AndAlso _
+                        If .Cells(intROW, prow1.pos("사업자번호", True)).Text.Trim <> "" AndAlso _
                            .Cells(intROW, prow1.pos("사업장번호", True)).Text.Trim <> "" Then
                             CMD2.Parameters(":예비").Value = STRT(.Cells(intROW, prow1.pos("사업자번호", True)).Text, vbStCRLF, "") + "-" + STRT(.Cells(intROW, prow1.pos("사업장번호", True)).Text.Trim, vbStCRLF, "")
                         Else
@@ -660,7 +662,7 @@ Partial Public Class XVAT
                                 공급가액합계 += selectedDT.DefaultView(intDT)("공급가액")
                                 세액합계 += selectedDT.DefaultView(intDT)("세액")
                                 총공급가액 += selectedDT.DefaultView(intDT)("합계")
-                                총세액 += selectedDT.DefaultView(intDT)("세금계산서발행")
+                                총세액 += selectedDT.DefaultView(intDT)("면세")
                                 If int실제행수 = 4 Then strTotal = selectedDT.DefaultView(intDT)("승인년월일")
                             ElseIf int실제행수 <= 3 Then
                                 공급가액합계 += selectedDT.DefaultView(intDT)("공급가액")
@@ -705,7 +707,7 @@ Partial Public Class XVAT
                                 ' With exactly four lines, slot 1 is rewritten with the fourth
                                 ' line, so the first line's data is no longer stored and slots 2
                                 ' and 3 keep lines two and three.
-                                CMD2.Parameters(":품목1").Value = selectedDT.DefaultView(3)("승인년월일")
+                                CMD2.Parameters(":품목1").Value = STRT(str승인년월일, "-", "")
                                 CMD2.Parameters(":품목명1").Value = selectedDT.DefaultView(3)("세금계산서발행")
                                 CMD2.Parameters(":품목규격1").Value = selectedDT.DefaultView(3)("승인번호")
                                 CMD2.Parameters(":단가1").Value = selectedDT.DefaultView(3)("합계")
@@ -727,8 +729,10 @@ Partial Public Class XVAT
 
                     End If
                 Next
-                ' The connection is closed only when the loop finishes normally.
+                Finally
+                ' The connection is closed when the loop ends, normally or by an exception.
                 CN1.Close()
+                End Try
 
                 ' Reports how many invoices were loaded and how many were skipped as already
                 ' recorded.
@@ -739,6 +743,9 @@ Partial Public Class XVAT
                 F읽기("")
 
             End With
+            Finally
+                Me.Cursor = Cursors.Default
+            End Try
         End If
 
     End Sub
