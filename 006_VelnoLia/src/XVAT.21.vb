@@ -243,7 +243,7 @@ Partial Public Class XVAT
         ' The totals row is added first, and then cell 1 of the last row, the totals row, gets the
         ' fixed text.
         fpx.P합계표시(False, False, , 0, False, 1, False)
-        fpx.fpS.Cells(fpx.fpS.RowCount - 1, 1).Text = "자료가 없습니다"
+        fpx.fpS.Cells(fpx.fpS.RowCount - 1, 1).Text = "합계"
 
         ' The list becomes a child window of the main form only when the 폭표시 setting is 0.
         If util.cfg숫자("폭표시", , "") = 0 Then
