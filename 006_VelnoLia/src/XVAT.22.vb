@@ -189,6 +189,7 @@ Partial Public Class XVAT
         ' BB is never shown.
         Dim BB As New XVATedit
         Dim AA As New VATedited
+        Try
         BB.c사용사업자 = c사업자번호
         AA.c사용사업자 = c사업자번호
         AA.c작성일자 = c작성일자
@@ -278,6 +279,10 @@ Partial Public Class XVAT
 
 
         End If
+        Finally
+            BB.Dispose()
+            AA.Dispose()
+        End Try
     End Sub
 
     Private Sub Fp매출_ComboDropDown(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles Fp매출.ComboDropDown
@@ -346,6 +351,7 @@ Partial Public Class XVAT
             Dim CB As OleDb.OleDbCommand
             Dim CN As New OleDb.OleDbConnection(config.ConnStr)
             CN.Open()
+            Try
             CB = CN.CreateCommand
             ' The update text is built by joining La(0) and i구번 into the command.
             CB.CommandText = StringPool.Decode(3912912) & La(0) & StringPool.Decode(3912956) & CStr(i구번)
@@ -353,7 +359,9 @@ Partial Public Class XVAT
             ' The log is written on the same open connection before it is closed. It records the
             ' old customer, Ls관리번호, the new La(0) and La(1).
             MainUt.F작업로그기록(CN, CStr(i거래처) & StringPool.Decode(3912990) & Ls관리번호 & StringPool.Decode(3912996) & La(0) & StringPool.Decode(3913004) & La(1), StringPool.Decode(3913010) & CStr(i구번), False, "", 0, StringPool.Decode(3913064))
-            CN.Close()
+            Finally
+                CN.Close()
+            End Try
             ' F읽기 reloads the list so the grid shows the new customer.
             F읽기("")
         End If
