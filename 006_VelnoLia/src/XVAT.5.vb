@@ -170,7 +170,7 @@ Partial Public Class XVAT
         avjn.MaxDrop = 10
         fpS.Cells(11, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
 
-        Dim vVar色 As Color = Color.FromArgb(Convert.ToInt16("230", 16), Convert.ToInt16("224", 16), Convert.ToInt16("236", 16))
+        Dim vVar色 As Color = Color.FromArgb(Convert.ToInt16("230", 10), Convert.ToInt16("224", 10), Convert.ToInt16("236", 10))
 
 
         Dim i1 As Integer
