@@ -164,7 +164,7 @@ Partial Public Class XVAT
                 fpS.Cells(x행, f.pos("품목" & Util.PSTR(lineNo), True, True)).Text = Util.NullToStr(rowView.Item("품목" & Util.PSTR(lineNo)))
             End If
         Next
-        fpS.Cells(x행, f.pos("부가세제외가격", True, True)).Text = rowView.Item("부가세제외가격")
+        fpS.Cells(x행, f.pos("부가세제외가격", True, True)).Text = Util.NullToStr(rowView.Item("부가세제외가격"))
         ' 매출처 is stored as text here and read back through drVAL by the red-row check.
         fpS.Cells(x행, f.pos("매출처", True, True)).Text = Util.NullToNum(rowView.Item("매출처"))
         ' 상품코드 is cleared for every record.
