@@ -95,7 +95,7 @@ Inherits System.Windows.Forms.Form
         aviv = DTOC(dt2.Value, False, 0)
         Dim k As New System.Data.OleDb.OleDbConnection(ConnStr) : k.Open()
         Dim bb As Boolean = False
-        Dim xxx As Integer = drVAL(cfgRead("xxx계산서당월전표조회건수", "", ""), True)
+        Dim xxx As Integer = drVAL(cfgRead("xxx전자계산서SYNC날짜", "", ""), True)
         avjq = aviu
         ' The expanded range applies when "include pending e-filing" is ticked, or when avio is
         ' set and the void tab is checked.
@@ -197,8 +197,8 @@ Inherits System.Windows.Forms.Form
             If avjr = True Then
                 ac = "SELECT * FROM (SELECT A.*, " & WORK & " AS WORK FROM 계산서대장 AS A WHERE 일자>" & YEAR4(avjq) & ") AS B"
             Else
-                ac = "SELECT * FROM (SELECT A.*, " & WORK & " AS WORK FROM 계산서대장 AS A WHERE 일자>" & YEAR4(avjq) & _
-                   " AND 일자<=" & YEAR4(aviv) & ") AS B"
+                ac = "SELECT * FROM (SELECT A.*, " & WORK & " AS WORK FROM 계산서대장 AS A WHERE 일자>=" & YEAR4(avjq) & "0101" & _
+                   " AND 일자<=" & YEAR4(aviv) & "1231" & ") AS B"
             End If
         Else
             ac = "SELECT * FROM (SELECT A.*, " & WORK & sqlPOS
