@@ -263,9 +263,9 @@ Partial Public Class XVATedit
         cn = New OleDbConnection(config.ConnStr)
         DtSet = New DataTable
 
-        ' One query runs per calendar year in the range, and each Fill appends its rows to the
-        ' same DtSet. A range from 2023 to 2024 runs two queries. The year goes into each row as
-        ' the wyear column. A row matches when mCust is either the sales partner or custid_ref.
+        ' The query runs once over the whole date range and fills DtSet. The start year goes
+        ' into each row as the wyear column. A row matches when mCust is either the sales
+        ' partner or custid_ref.
         For ii = mv시작년 To mv종료년
             d래대 = "SELECT vatbook.wdate,vatbook.onum,bukum1,bukum2,hcost2,hcost1,vatbook.mbunho,bcode,hcode,bgae2," & _
                     "rtrim(left(juso2,30)) as juso2,'매출' as fname," & _
@@ -277,7 +277,7 @@ Partial Public Class XVATedit
                     " AND " & 수금액
             aa = New OleDbDataAdapter(d래대, cn)
 
-            ' If any year's query fails, the message is shown and the method returns before
+            ' If the query fails, the message is shown and the method returns before
             ' writing anything to the grid.
             Try
                 aa.Fill(DtSet)
@@ -285,6 +285,7 @@ Partial Public Class XVATedit
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
+            Exit For
         Next
 
         dv = New DataView(DtSet)
@@ -298,8 +299,8 @@ Partial Public Class XVATedit
             iii = CInt(NullToNum(dv.Item(i)("mbunho")))
             mv부가세 = CDec(dv.Item(i)("bukum2"))         '부가세
             mv계정코드 = CInt(dv.Item(i)("hcode"))
-            mv거래처코드 = CInt(dv.Item(i)("custid"))
-            mv상대거래처코드 = CInt(dv.Item(i)("custid_ref"))
+            mv거래처코드 = CInt(NullToNum(dv.Item(i)("custid")))
+            mv상대거래처코드 = CInt(NullToNum(dv.Item(i)("custid_ref")))
             mv공급가격 = CDec(dv.Item(i)("bukum1"))
 
             ' Collects the first pum2 text for each category, padded with eight spaces. v1 takes
