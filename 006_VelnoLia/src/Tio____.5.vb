@@ -188,8 +188,8 @@ Partial Public Class Tio전표찾기
     Private Sub F전체선택_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp.CellClick
         If fps.RowCount = 0 Then Exit Sub
         Dim nRow As Integer = e.Row
-        ' The count is reset on every click, so a click on an ordinary cell leaves it at 0 and
-        ' disables gb변경항목선택.
+        ' The count is reset on every click and then recomputed from the checked, visible rows,
+        ' which enables or disables gb변경항목선택.
         cnt선택 = 0
         If fps.RowCount > 0 And e.ColumnHeader And e.Column = 0 Then
             Dim p As Boolean = Not (fps.Cells(0, 0).Value)
@@ -201,6 +201,12 @@ Partial Public Class Tio전표찾기
                     cnt선택 = cnt선택 + 1
                 End If
 
+            Next
+        Else
+            For i As Integer = 0 To fps.RowCount - 1
+                If fps.Cells(i, 0).Value = True AndAlso fps.Rows(i).Visible Then
+                    cnt선택 = cnt선택 + 1
+                End If
             Next
         End If
         gb변경항목선택.Enabled = cnt선택 > 0
@@ -220,6 +226,8 @@ Partial Public Class Tio전표찾기
         계정번호 = fps.Cells(nRow, fp유틸.pos(n계정List, True, True)).Text
         거래처번호번호 = fps.Cells(nRow, fp유틸.pos(n거래처코드List, True, True)).Text
         전표구분 = fps.Cells(nRow, fp유틸.pos(n전표구분List, True, True)).Text
+        ' The grid's own 전표구분 is kept for the insert's 전표구분 column before it becomes the kind.
+        Dim 원전표구분 As Integer = 전표구분
         전표구분 = F계정2전표종류(전표구분)
         거래사실확인 = fps.Cells(nRow, fp유틸.pos(n거래사실확인List, True, True)).Value
         Dim 상세정보 As String
@@ -244,7 +252,7 @@ Partial Public Class Tio전표찾기
             cmd.CommandText = _
             "select * from 보조원장ily WHERE 계정 = ? AND 거래처번호 = ? AND 순번 = ? AND 전표종류 = ?"
             cmd.Parameters.AddWithValue("@계정", 전표번호)
-            cmd.Parameters.AddWithValue("@거래처번호", 계정번호)
+            cmd.Parameters.AddWithValue("@거래처번호", 거래처번호번호)
             cmd.Parameters.AddWithValue("@순번", 순번)
             cmd.Parameters.AddWithValue("@전표종류", 전표구분)
         End If
@@ -301,10 +309,10 @@ Partial Public Class Tio전표찾기
                 ' The six values bind in order to the six ? markers of the column list.
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@전표번호", 전표번호)
-                cmd.Parameters.AddWithValue("@거래처번호", 순번)
-                cmd.Parameters.AddWithValue("@계정번호", 전표구분)
-                cmd.Parameters.AddWithValue("@전표종류", 계정번호)
-                cmd.Parameters.AddWithValue("@전표구분", 거래처번호번호)
+                cmd.Parameters.AddWithValue("@거래처번호", 거래처번호번호)
+                cmd.Parameters.AddWithValue("@계정번호", 계정번호)
+                cmd.Parameters.AddWithValue("@전표종류", 전표구분)
+                cmd.Parameters.AddWithValue("@전표구분", 원전표구분)
                 cmd.Parameters.AddWithValue("@상세정보", gds.Encoding())
                 cmd.ExecuteNonQuery()
 
