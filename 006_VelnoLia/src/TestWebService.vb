@@ -40,54 +40,84 @@ Public Class TestWebService
 
     Private Sub bt거래처등록SQL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처등록SQL.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
-        Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb거래처등록SQL.Text)
-        Dim 인코딩SQL As String = Convert.ToBase64String(encData)
-        lb거래처처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "KR", "거래처", tb거래처관리코드.Text, 인코딩SQL)
-        Me.Cursor = Cursors.Arrow
+        Try
+            Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
+            Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb거래처등록SQL.Text)
+            Dim 인코딩SQL As String = Convert.ToBase64String(encData)
+            lb거래처처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "KR", "거래처", tb거래처관리코드.Text, 인코딩SQL)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
     Private Sub bt거래처수정SQL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처수정SQL.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
-        Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb거래처등록SQL.Text)
-        Dim 인코딩SQL As String = Convert.ToBase64String(encData)
-        lb거래처처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "RE", "거래처", tb거래처관리코드.Text, 인코딩SQL)
-        Me.Cursor = Cursors.Arrow
+        Try
+            Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
+            Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb거래처등록SQL.Text)
+            Dim 인코딩SQL As String = Convert.ToBase64String(encData)
+            lb거래처처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "RE", "거래처", tb거래처관리코드.Text, 인코딩SQL)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
     Private Sub bt거래처삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처삭제.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
-        lb거래처처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "DE", "거래처", tb거래처관리코드.Text, "")
-        Me.Cursor = Cursors.Arrow
+        Try
+            Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
+            lb거래처처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "DE", "거래처", tb거래처관리코드.Text, "")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
     Private Sub bt품목삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt품목삭제.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
-        lb품목처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "DE", "품목", tb품목관리코드.Text, "")
-        Me.Cursor = Cursors.Arrow
+        Try
+            Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
+            lb품목처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "DE", "품목", tb품목관리코드.Text, "")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
 
     End Sub
 
     Private Sub bt품목등록SQL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt품목등록SQL.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
-        Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb품목등록SQL.Text)
-        Dim 인코딩SQL As String = Convert.ToBase64String(encData)
+        Try
+            Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
+            Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb품목등록SQL.Text)
+            Dim 인코딩SQL As String = Convert.ToBase64String(encData)
 
-        lb품목처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "KR", "품목", tb품목관리코드.Text, 인코딩SQL)
-        Me.Cursor = Cursors.Arrow
+            lb품목처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "KR", "품목", tb품목관리코드.Text, 인코딩SQL)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
     Private Sub bt품목수정SQL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt품목수정SQL.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
-        Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb품목등록SQL.Text)
-        Dim 인코딩SQL As String = Convert.ToBase64String(encData)
-        lb품목처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "RE", "품목", tb품목관리코드.Text, 인코딩SQL)
-        Me.Cursor = Cursors.Arrow
+        Try
+            Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
+            Dim encData As Byte() = System.Text.Encoding.Default.GetBytes(tb품목등록SQL.Text)
+            Dim 인코딩SQL As String = Convert.ToBase64String(encData)
+            lb품목처리결과.Text = Ksql.SqlExcute(tb접속키.Text, "RE", "품목", tb품목관리코드.Text, 인코딩SQL)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
 
     End Sub
 
@@ -99,9 +129,14 @@ Public Class TestWebService
 
     Private Sub bt서비스체크_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt서비스체크.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
-        lb서비스체크.Text = Ksql.CheckService(tb접속키.Text)
-        Me.Cursor = Cursors.Arrow
+        Try
+            Dim Ksql As New peltefen80_1443_WS_shop.WS_Shop
+            lb서비스체크.Text = Ksql.CheckService(tb접속키.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Arrow
+        End Try
 
     End Sub
 End Class
