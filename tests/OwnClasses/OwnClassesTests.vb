@@ -360,4 +360,28 @@ Public Class OwnClassesTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The shop web-service test window as GitaForm's menu opens it (util.F독립폼관리): its service check asks WS_Shop,
+    ''' which this machine does not serve; the window says what went wrong and gives back the normal cursor.
+    ''' </summary>
+    <Fact>
+    Public Sub 쇼핑몰웹서비스_점검이_실패하면_알리고_커서를_돌려놓는다()
+        ProgramStart.LogIn()
+        Try
+            Dim f As Form = util.F독립폼관리(New TestWebService)
+            Application.DoEvents()
+            Try
+                Dim before As Integer = ProgramStart.Messages.Count
+                Find(Of Button)(f, "bt서비스체크").PerformClick()
+                Assert.Equal(Cursors.Arrow, f.Cursor)
+                Assert.True(ProgramStart.Messages.Count > before)
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        Finally
+            ProgramStart.LogOut()
+        End Try
+    End Sub
+
 End Class
