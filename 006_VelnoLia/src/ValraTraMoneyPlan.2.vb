@@ -261,6 +261,7 @@ Partial Public Class ValraTraMoneyPlan
         pd미리보기.is중간범위인쇄 = True
 
         pd미리보기.ShowDialog()
+        pd미리보기.Dispose()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
