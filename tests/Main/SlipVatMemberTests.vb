@@ -190,4 +190,23 @@ Public Class SlipVatMemberTests
     Public Sub Number2Hangle_십만은_만을_한번_쓴다()
         Assert.Equal("일십만", util.Number2Hangle(100000))
     End Sub
+
+    ''' <summary>
+    ''' The e-tax sync (VatUtil.P전자계산서SYNC, as the desk's sync button runs it over the last three days) answers False
+    ''' for a business that has no tax invoice in the period, once the host is reached.
+    ''' </summary>
+    <Fact>
+    Public Sub 전자계산서SYNC_기간에_계산서가_없으면_False()
+        Dim saved As Boolean = config.is호스트OK
+        config.is호스트OK = True
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE 세금계산서 (eTAX_SEQ INTEGER, SAL_TAX DOUBLE, SUP_VAT DOUBLE, BUS_NO1 VARCHAR(20), BUS_NO2 VARCHAR(20), CREE_DAT VARCHAR(14), PUB_DAT1 VARCHAR(8))")
+        Try
+            ' The program's own connection type (the OleDb stand-in compiled into VelnoLia), unopened as the button hands it on.
+            Dim cn As Object = Activator.CreateInstance(GetType(VATMULTI).Assembly.GetType("System.Data.OleDb.OleDbConnection"), config.ConnStr)
+            Assert.False(VatUtil.P전자계산서SYNC(cn, util.DTOC(Today.AddDays(-3), False, 0), util.DTOC(Today, False, 0), New ArrayList From {"123-45-67890"}, True))
+        Finally
+            ProgramStart.Run(config.ConnStr, "DROP TABLE 세금계산서")
+            config.is호스트OK = saved
+        End Try
+    End Sub
 End Class
