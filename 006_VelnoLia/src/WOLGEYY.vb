@@ -484,6 +484,7 @@ Public Class WOLGEYY
             mydr = mycommand.ExecuteReader()
 
             BOOLREAD = mydr.Read()
+            If BOOLREAD Then myYM = util.drLEFT(mydr("YYMM"), 7)
 
             Do While BOOLREAD
                 ' BOOLFIRST is already False after the first pass, so this branch does not run in
