@@ -248,7 +248,9 @@ Public Class WOLGE
         FOMLPRINT.P합계출력(FOMLPRINT.fpS, 0)
         ' After P합계출력, the last row's cell in this column is overwritten with the text of the row
         ' above it.
-        FOMLPRINT.fpS.Cells(FOMLPRINT.fpS.RowCount - 1, FOMLPRINT.pos("잉여금", True)).Text = FOMLPRINT.fpS.Cells(FOMLPRINT.fpS.RowCount - 2, FOMLPRINT.pos("잉여금", True)).Text
+        If FOMLPRINT.fpS.RowCount >= 2 Then
+            FOMLPRINT.fpS.Cells(FOMLPRINT.fpS.RowCount - 1, FOMLPRINT.pos("잉여금", True)).Text = FOMLPRINT.fpS.Cells(FOMLPRINT.fpS.RowCount - 2, FOMLPRINT.pos("잉여금", True)).Text
+        End If
 
         Me.Cursor = Windows.Forms.Cursors.Arrow
         ' When the ALARM setting is 0 the window opens as an MDI child of n메인폼; otherwise it opens
