@@ -460,6 +460,7 @@ Public Class WONJANG_BLIND
             Exit Sub
         End If
         BC1.ShowDialog()
+        BC1.Dispose()
 
     End Sub
 
