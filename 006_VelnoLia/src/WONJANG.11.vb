@@ -596,6 +596,7 @@ Partial Public Class WONJANG
 		ascl.fpS.Cells(0, 0, ascl.fpS.RowCount - 1, ascl.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 		
 		' Set only when the method reaches its end; the early exits leave it unchanged.
+		asgjfont.Dispose()
 		arwq = True
 	End Sub
 	

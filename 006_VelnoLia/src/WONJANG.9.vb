@@ -491,6 +491,7 @@ Partial Public Class WONJANG
 
         End With
         ' arwq is set only on this path; every earlier exit leaves it as it was.
+        fontBold10.Dispose()
         arwq = True
 
     End Sub
