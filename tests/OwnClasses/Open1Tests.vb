@@ -302,4 +302,17 @@ Public Class Open1Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The attendance sheet (WorkStat, as the desk's menu makes it) asks is정상근무일 for each day of the month when it
+    ''' colours the day headers and counts the red cells: a day whose month and day are in its holiday list (12 February)
+    ''' is not a regular working day; the day before it is.
+    ''' </summary>
+    <Fact>
+    Public Sub 근무현황이_지정된_휴일을_정상근무일로_세지_않는다()
+        Using f As New WorkStat
+            Assert.False(f.is정상근무일(New DateTime(2015, 2, 12)))
+            Assert.True(f.is정상근무일(New DateTime(2015, 2, 11)))
+        End Using
+    End Sub
+
 End Class
