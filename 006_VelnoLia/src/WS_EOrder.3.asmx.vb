@@ -43,6 +43,7 @@ Partial Public Class WS_EOrder
             dRow("자료") = cok
             dRow("nAlertIndex") = 0
             dt.Rows.Add(dRow)
+            Me.asii.Conn.Close()
             Return dt
         End If
         Me.asii.LoadCfg(False)
@@ -221,6 +222,7 @@ NoIJUM:
         asii.ParamConn = asii.Conn
         asii.Conn.Open()
         ComErr = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If ComErr <> "" Then
             Return tblVIP
         End If
