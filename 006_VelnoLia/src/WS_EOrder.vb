@@ -59,6 +59,7 @@ Partial Public Class WS_EOrder
             Dim drH As DataRow = dtResult.NewRow
             drH(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639806)) = cErrMsg
             dtResult.Rows.Add(drH)
+            asii.Conn.Close()
             Return dtResult
         End If
 
@@ -153,6 +154,7 @@ Partial Public Class WS_EOrder
 
         End With
 
+        asii.Conn.Close()
         Return dtResult
 
     End Function
@@ -215,6 +217,7 @@ Partial Public Class WS_EOrder
                 drH(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3640834)) = cErrMsg
                 drH(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3640846)) = 0
                 dtResult.Rows.Add(drH)
+                asii.Conn.Close()
                 Return dtResult
             End If
 
