@@ -100,6 +100,7 @@ Partial Public Class WS_EOrder
                 NewRow = dt.NewRow : NewRow("컬럼1") = "" : NewRow("컬럼2") = "ERROR" : NewRow("컬럼3") = "" : NewRow("컬럼4") = ""
                 NewRow("컬럼5") = "" : NewRow("컬럼6") = "" : NewRow("컬럼7") = "" : NewRow("컬럼8") = "" : NewRow("컬럼9") = "" : NewRow("컬럼10") = ""
                 NewRow("컬럼11") = "" : NewRow("컬럼12") = "" : NewRow("컬럼13") = "" : NewRow("컬럼14") = "" : NewRow("컬럼15") = "" : dt.Rows.Add(NewRow)
+                asii.Conn.Close()
                 Return dt
             End If
         End If
@@ -119,6 +120,7 @@ Partial Public Class WS_EOrder
             NewRow = dt.NewRow : NewRow("컬럼1") = "" : NewRow("컬럼2") = "담당자코드 : " & CStr(nNum)
             NewRow("컬럼3") = "" : NewRow("컬럼4") = "" : NewRow("컬럼5") = "" : NewRow("컬럼6") = "" : NewRow("컬럼7") = "" : NewRow("컬럼8") = "" : NewRow("컬럼9") = ""
             NewRow("컬럼10") = "" : NewRow("컬럼11") = "" : NewRow("컬럼12") = "" : NewRow("컬럼13") = "" : NewRow("컬럼14") = "" : NewRow("컬럼15") = "" : dt.Rows.Add(NewRow)
+            asii.Conn.Close()
             Return dt
         End If
 
