@@ -204,7 +204,7 @@ Partial Module WS_Util1
         Else
             btn인쇄.Enabled = False
         End If
-        If util.drLEFT(util.NullToStr(주문r("rtcd")), 9) = "auto 2 1" Then
+        If util.drLEFT(util.NullToStr(주문r("rtcd")), 8) = "auto 2 1" Then
             btn재인쇄.Enabled = True
         Else
             btn재인쇄.Enabled = False
