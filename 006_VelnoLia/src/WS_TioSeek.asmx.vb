@@ -34,6 +34,7 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
 
         Dim return_value As String
         Try
+        Try
             ' The key is split on "<<S>>" and fields 0 to 26 are read by position. A short key or
             ' a non-numeric value in a converted field throws inside this Try and returns "Error
             ' Section [key]:" with the exception text.
@@ -607,6 +608,9 @@ Partial Class WS_TioSeek : Inherits System.Web.Services.WebService
         ' This is the single exit for failures caught in the Try blocks, returning the
         ' section-tagged message that was built there.
         Return return_value
+        Finally
+            If crp IsNot Nothing AndAlso crp.Conn IsNot Nothing Then crp.Conn.Close()
+        End Try
     End Function
 
 End Class
