@@ -205,7 +205,7 @@ Partial Public Class XBROW
         End If
         If WORK = "매입내역" Or WORK = "매입취소대상아이템" Then
             ' Sort keys are grid columns 0 to 2 ascending. Setting 2 adds column 3, and setting 3
-            ' adds columns 3 and 4.
+            ' adds columns 3 and 4; any other value sorts on columns 0 to 2 only.
             ReDim sp(4)
             sp(0) = New SortInfo(0, True, Comparer.Default)
             sp(1) = New SortInfo(1, True, Comparer.Default)
@@ -217,10 +217,13 @@ Partial Public Class XBROW
                 If b > 0 Then
                     srt = util.cfg숫자("매입취소시허용(품명기준)", "품명정렬", "")
                     If srt = 2 Then
+                        ReDim Preserve sp(3)
                         sp(3) = New SortInfo(3, True, Comparer.Default)
                     ElseIf srt = 3 Then
                         sp(3) = New SortInfo(3, True, Comparer.Default)
                         sp(4) = New SortInfo(4, True, Comparer.Default)
+                    Else
+                        ReDim Preserve sp(2)
                     End If
                     lstitem.SortRows(0, lstitem.RowCount, sp)
                 End If
@@ -233,10 +236,13 @@ Partial Public Class XBROW
                 If b > 0 Then
                     srt = util.cfg숫자("매입취소허용(품명기준)", "SUPER", "")
                     If srt = 2 Then
+                        ReDim Preserve sp(3)
                         sp(3) = New SortInfo(3, True, Comparer.Default)
                     ElseIf srt = 3 Then
                         sp(3) = New SortInfo(3, True, Comparer.Default)
                         sp(4) = New SortInfo(4, True, Comparer.Default)
+                    Else
+                        ReDim Preserve sp(2)
                     End If
                     lstitem.SortRows(0, lstitem.RowCount, sp)
                 End If
