@@ -200,6 +200,7 @@ Partial Public Class XBROW   ' Form
         ' Business-card contacts are appended and then edited the same way, and cancelling deletes
         ' the new contact.
         Now항목코드 = dao명함정보.DbAppend(tb검색.Text)
+        dao명함정보.Dispose()
         Now신규항목코드 = Now항목코드
         If Now항목코드 > 0 Then
             dao명함정보 = New MemberGtNew("", Now항목코드)
@@ -217,6 +218,7 @@ Partial Public Class XBROW   ' Form
             Else
                 p추가취소 = True
                 F명함삭제(Now항목코드)
+                dao명함정보.Dispose()
             End If
             Return dao명함정보.DialogResult = Windows.Forms.DialogResult.OK
         End If
