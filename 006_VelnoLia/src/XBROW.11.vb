@@ -98,12 +98,15 @@ Partial Public Class XBROW
                 s휴대폰 = CStr(DBUtil.GuraeRead("", 코드, False, False))
                 s기타 = CStr(DBUtil.GuraeRead("", 코드, False, False))
                 cn = New OleDbConnection(config.ConnStr)
-                cn.Open()
-                ' Only this branch fills s코드 and s잔액: the balance is computed on an open
-                ' connection as of config.x가상시계, then formatted with config.xxPICGUM and trimmed.
-                ' The other branches leave both empty.
-                s잔액 = util.TRG(MainUt.CUSTJAN_DATE(cn, util.DTOC(config.x가상시계, False, 0), -1, 코드, 0D, 0D, False), config.xxPICGUM, "").Trim()
-                cn.Close()
+                Try
+                    cn.Open()
+                    ' Only this branch fills s코드 and s잔액: the balance is computed on an open
+                    ' connection as of config.x가상시계, then formatted with config.xxPICGUM and trimmed.
+                    ' The other branches leave both empty.
+                    s잔액 = util.TRG(MainUt.CUSTJAN_DATE(cn, util.DTOC(config.x가상시계, False, 0), -1, 코드, 0D, 0D, False), config.xxPICGUM, "").Trim()
+                Finally
+                    cn.Close()
+                End Try
             Case ""
                 s이름 = CStr(DBUtil.SaRead("", 코드, False))
                 s휴대폰 = CStr(DBUtil.SaRead("", 코드, False))
