@@ -166,4 +166,45 @@ Public Class Open2Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The order editor (XORDERedit), opened as XORDER's 수정 button opens it on the order grid with its second row active:
+    ''' 저장 writes that row's edit to its own database row and leaves the first order as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub 발주수정창은_고친_행을_저장한다()
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE 발주수정시험 (D2003_01 INTEGER PRIMARY KEY, D2003_0P TEXT(8), D2003_0J TEXT(8), D2003_0C INTEGER, D2003_5C INTEGER, D2003_SC INTEGER, D2003_0N TEXT(8), D2003_0Q DOUBLE, D2003_2Q DOUBLE, D2003_7Q DOUBLE, D2003_8W DOUBLE, D2003_0T TEXT(255), D2003_2J TEXT(30))")
+        Dim cols = {"D2003_01", "D2003_0P", "D2003_0D", config.SaName("사원"), "D2003_5N", "D2003_5X", "D2003_0J", "D2003_0N", "D2003_2J", "D2003_0Q", "D2003_2Q", "D2003_7Q", "D2003_8W", "D2003_0T", "D2003_0C", "D2003_SC", "D2003_5C", "D2003_0G"}
+        Dim fl(cols.Length - 1, 2) As String
+        For i = 0 To cols.Length - 1 : fl(i, 0) = cols(i) : fl(i, 1) = "" : fl(i, 2) = "" : Next
+        Dim grid As New FarPoint.Win.Spread.FpSpread
+        grid.Sheets.Add(New FarPoint.Win.Spread.SheetView)
+        Dim u As New fp유틸(grid) With {.spFIELD = fl}
+        Dim sheet = grid.Sheets(0)
+        sheet.ColumnCount = cols.Length : sheet.RowCount = 2
+        For r = 0 To 1
+            ProgramStart.Run(config.ConnStr, "INSERT INTO 발주수정시험 (D2003_01, D2003_0P, D2003_0C, D2003_5C, D2003_SC, D2003_0T) VALUES (?, ?, 3, 7, 0, '처음')", r + 1, "A-" & (r + 1))
+            sheet.Cells(r, u.pos("D2003_01")).Value = r + 1
+            sheet.Cells(r, u.pos("D2003_0P")).Text = "A-" & (r + 1)
+            sheet.Cells(r, u.pos("D2003_0C")).Value = 3
+            sheet.Cells(r, u.pos("D2003_5C")).Value = 7
+            sheet.Cells(r, u.pos("D2003_SC")).Value = 0
+            sheet.Cells(r, u.pos("D2003_2Q")).Text = "0"
+            sheet.Cells(r, u.pos("D2003_0T")).Text = "처음"
+        Next
+        sheet.SetActiveCell(1, 0)
+        Dim e As New XORDERedit With {.is추가 = False, .FILE = "발주수정시험", .WorkName = "발주", .WorkName2 = "입고", .f = u, .fpS = sheet}
+        Dim result As DialogResult
+        ProgramStart.Answering(Function(w) w Is e,
+                               Sub(w)
+                                   e.tb비고.Text = "고침"
+                                   e.bt저장.PerformClick()
+                               End Sub,
+                               Sub() result = e.ShowDialog())
+        e.Dispose()
+        grid.Dispose()
+        Assert.Equal(DialogResult.OK, result)
+        Assert.Equal("고침", ProgramStart.Run(config.ConnStr, "SELECT D2003_0T FROM 발주수정시험 WHERE D2003_01 = 2"))
+        Assert.Equal("처음", ProgramStart.Run(config.ConnStr, "SELECT D2003_0T FROM 발주수정시험 WHERE D2003_01 = 1"))
+    End Sub
+
 End Class
