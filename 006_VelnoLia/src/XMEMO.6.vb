@@ -58,7 +58,6 @@ Partial Public Class XMEMO
                 ' A positive autokey also updates the XLOG_EX row with that key; zero or a
                 ' negative value leaves XLOG_EX untouched.
                 If autokey > 0 Then
-                    cmd.Parameters.Add("id", OleDbType.VarChar, 50).Value = xID
                     cmd.Parameters.Add("param3", OleDbType.VarChar, 50).Value = p최종수정시간
                     cmd.Parameters.Add("param10", OleDbType.VarChar, 255).Value = ""
                     cmd.Parameters.Add("param11", OleDbType.VarChar, 4000).Value = ""
@@ -66,10 +65,11 @@ Partial Public Class XMEMO
                     cmd.CommandText = "update XLOG_EX set param3=?,param4='',param10=?,param11=? where autokey=?"
                     cmd.ExecuteNonQuery()
                 End If
-                cn.Close()
             End If
 
         End If
+        dr.Close()
+        cn.Close()
     End Sub
 
 
@@ -472,7 +472,7 @@ Partial Public Class XMEMO
         ' With no matching row the checks keep whatever state the last opening left them in.
         If dt.Rows.Count > 0 Then
             Dim dr As DataRow = dt.Rows(0)
-            Dim str권한 As String = CStr(dr("param1"))
+            Dim str권한 As String = NullToStr(dr("param1"))
             공개ToolStripMenuItem.Checked = BooIF(SUBS(str권한, 1, 1) = "1", True, False)
             팝업ToolStripMenuItem.Checked = BooIF(SUBS(str권한, 65, 1) = "1", True, False)
             화면고정ToolStripMenuItem.Checked = BooIF(SUBS(str권한, 85, 1) = "1", True, False)
