@@ -376,11 +376,12 @@ Partial Public Class XMEMO_editNew
     Private Sub F웹에디터사진(ByVal 파일경로 As String)
 
         Try
-            Dim fs As New FileStream(파일경로, FileMode.Open, FileAccess.Read, FileShare.Read)
-            Dim str As New StreamReader(fs)
-            mem사진 = New Byte(CInt(fs.Length - 1)) {}
-            '                         ~~~~~~~~~~~~~~ 파일의 크기
-            fs.Read(mem사진, 0, fs.Length)
+            Using fs As New FileStream(파일경로, FileMode.Open, FileAccess.Read, FileShare.Read)
+                Dim str As New StreamReader(fs)
+                mem사진 = New Byte(CInt(fs.Length - 1)) {}
+                '                         ~~~~~~~~~~~~~~ 파일의 크기
+                fs.Read(mem사진, 0, fs.Length)
+            End Using
             dbImage2Binary()
 
             F인크리멘트(True, True)
@@ -444,8 +445,8 @@ Partial Public Class XMEMO_editNew
         F알림음플레이()
     End Sub
     ''' <summary>
-    ''' Shared, so it can be called without an editor instance. "NONE" stays silent, "" or
-    ''' "STAR" use the chimes path, and any other value is treated as a sound file path. A
+    ''' Shared, so it can be called without an editor instance. "NONE" or "N" stays silent, "",
+    ''' "STAR" or "Y" use the chimes path, and any other value is treated as a sound file path. A
     ''' missing file gives a 30 ms beep at 392 Hz, and playback errors are reported instead of
     ''' thrown.
     ''' </summary>
@@ -453,12 +454,12 @@ Partial Public Class XMEMO_editNew
         Dim 파일경로 As String
         Dim 설정값 As String = util.cfgRead("메모알림음", "", "").Trim
 
-        파일경로 = "c:\Window\Media\chimes.wav"
+        파일경로 = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Windows), "Media\chimes.wav")
 
         Select Case 설정값
-            Case "NONE"
+            Case "NONE", "N"
                 Exit Sub
-            Case "", "STAR"
+            Case "", "STAR", "Y"
 
                 If File.Exists(파일경로) = False Then
                     Console.Beep(392, 30)
