@@ -351,6 +351,7 @@ Partial Public Class XMEMO_editNew
             MsgBox("파일을 사용중이므로 추가할수 없습니다." & vbCrLf & vbCrLf & "cpu 부하를 줄이면 해결되는 경우도 있습니다.")
             Exit Sub
         Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
 
         aufr("파일을 첨부 : " & auds, True)
@@ -412,6 +413,7 @@ Partial Public Class XMEMO_editNew
             MsgBox("해당 파일은 사용외이므로 첨부될수 없습니다.")
             Exit Sub
         Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
 
     End Sub
