@@ -400,7 +400,7 @@ Partial Public Class XMEMO_editNew
         ' Otherwise the sheet jumps to the body column and scrolls the body row to the top.
         If m덧글창숨김 = False Then
             fpS.SetActiveCell(0, mCol.pos("본문", True, True))
-            fp.ShowRow(m본문행, 0, FarPoint.Win.Spread.VerticalPosition.Top)
+            fp.ShowRow(0, m본문행, FarPoint.Win.Spread.VerticalPosition.Top)
         End If
     End Sub
 
