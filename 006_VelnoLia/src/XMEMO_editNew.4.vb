@@ -72,6 +72,7 @@ Partial Public Class XMEMO_editNew
             ' Nothing instead of stopping the save.
             Using M As New System.IO.MemoryStream(audn, 0, audn.Length)
                 M.Write(audn, 0, audn.Length)
+                M.Position = 0
                 Dim srcImg As Image = Image.FromStream(M, True)
                 ' Scales the photo to a fixed 77x60 before it is encoded as JPEG for the thumbnail
                 ' column.
