@@ -101,6 +101,7 @@ Partial Public Class XMEMO_editNew
 
         strSQL1 = "INSERT INTO [XMEMOS] (XMEMO_KEY, 게시자ID, 이벤트, 작성일자) " & "VALUES  (" & autokey
 
+        Dim t이전autokey As Integer = autokey
         Try
 
             cn.Open()
@@ -156,21 +157,24 @@ Partial Public Class XMEMO_editNew
                 cmd.CommandText = strSQL2
                 cmd.ExecuteNonQuery()
 
-                ' The new key is read as MAX(XMEMO_KEY) inside the same transaction. It is
-                ' then added to the three config lists together, so the key, the form and the
-                ' state array grow in step.
+                ' The new key is read as MAX(XMEMO_KEY) inside the same transaction. After the
+                ' commit it is added to the three config lists together, so the key, the form and
+                ' the state array grow in step.
                 cmd.CommandText = "SELECT MAX(XMEMO_KEY) FROM [XMEMO] "
                 autokey = cmd.ExecuteScalar
-                config.XMEMO_오픈된autokey.Add(autokey)
-                config.XMEMO_오픈된Form.Add(Me)
-                config.XMEMO_오픈된상태.Add(New Object() {Nothing, autokey, "", "", ""})
 
             End If
             trxn.Commit()
+            If t이전autokey = 0 Then
+                config.XMEMO_오픈된autokey.Add(autokey)
+                config.XMEMO_오픈된Form.Add(Me)
+                config.XMEMO_오픈된상태.Add(New Object() {Nothing, autokey, "", "", ""})
+            End If
         Catch ex As Exception
             ' If cn.Open or BeginTransaction fails, trxn is still Nothing and the rollback is
             ' skipped. The Finally block still closes the connection after Exit Function.
             If trxn IsNot Nothing Then trxn.Rollback()
+            autokey = t이전autokey
             MsgBox("DB저장중 문제발생")
             F글입력 = False
             Exit Function
