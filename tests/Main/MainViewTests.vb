@@ -124,4 +124,34 @@ Public Class MainViewTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Main's timer opens the public memo popups (XMEMO.popup공개팝업띄우기) of the memos the public check registered
+    ''' (XMEMO.DB공개팝업대상등록), and runs again whenever the check registers more: a memo whose popup is open gets
+    ''' no second window on the next run.
+    ''' </summary>
+    <Fact>
+    Public Sub 공개메모_팝업은_다음_회차에_같은_메모의_창을_또_열지_않는다()
+        ProgramStart.BehindLicenceCheck()
+        Dim key As Integer = 990001
+        Dim popups = Function() Application.OpenForms.OfType(Of xMEMO_talk)().Where(Function(t) t.autokey = key).ToList
+        XMEMO.DB공개팝업대상등록(key, key)
+        Try
+            XMEMO.popup공개팝업띄우기()
+            XMEMO.popup공개팝업띄우기()
+            Application.DoEvents()
+            Assert.Equal(1, popups().Count)
+        Finally
+            For Each t In popups()
+                t.Close()
+                t.Dispose()
+            Next
+            Dim i As Integer = config.XMEMO_오픈된autokey.IndexOf(key)
+            If i >= 0 Then
+                config.XMEMO_오픈된autokey.RemoveAt(i)
+                config.XMEMO_오픈된Form.RemoveAt(i)
+                config.XMEMO_오픈된상태.RemoveAt(i)
+            End If
+        End Try
+    End Sub
+
 End Class
