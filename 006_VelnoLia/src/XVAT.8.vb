@@ -334,7 +334,7 @@ Inherits System.Windows.Forms.Form
         End If
         If iStartRow > -1 And iStartCol > -1 Then
             With fpS
-                .RemoveSelection(0, 0, fpS.RowCount - 1, fpS.ColumnCount - 1)
+                .RemoveSelection(0, 0, fpS.RowCount, fpS.ColumnCount)
                 .SetActiveCell(iStartRow, 0) : .AddSelection(iStartRow, 0, 1, 1)
             End With
             fp.ShowRow(0, iStartRow, FarPoint.Win.Spread.VerticalPosition.Center) : avin = False
