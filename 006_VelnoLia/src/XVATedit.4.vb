@@ -90,9 +90,9 @@ Partial Public Class XVATedit
                     End If
                     oFps.SetActiveCell(AR, avtc)
                 Case avtc
-                    ' From the last column, rows 15 and 16 go to the next row's first column,
-                    ' while rows 13 and 14 jump to cell (20, 5).
-                    If AR >= 15 And AR <= 17 Then
+                    ' From the last column, rows 13 to 15 go to the next row's first column,
+                    ' while row 16 jumps to cell (20, 5).
+                    If AR >= 13 And AR <= 15 Then
                         oFps.SetActiveCell(AR + 1, avsw)
                     Else
                         oFps.SetActiveCell(20, 5)
