@@ -341,10 +341,10 @@ Partial Public Class XVATedit
         If VatUtil.F전자계산서작성일자체크(거래일자2, 구분2, "") = False Then Me.Cursor = Cursors.Arrow : Exit Sub
         If F입력체크(Fp수정2S, "입력완료_수정2") = False Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
-        ' The original is saved first. If that returns 0, the dialog stays open with nothing else
-        ' done.
+        ' The original is saved first. If that returns 0 or less, the dialog stays open with
+        ' nothing else done.
         Dim ob원천 As Integer = avud(Fp수정1S, "수정1")
-        If ob원천 = 0 Then
+        If ob원천 <= 0 Then
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
