@@ -82,4 +82,21 @@ Public Class Open3Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The revised-invoice form (XVATedit) as XVAT hands it its reason dialog: Enter in the last column of the first
+    ''' item row goes on to the first column of the next item row, as it does from the other item rows.
+    ''' </summary>
+    <Fact>
+    Public Sub 수정계산서_첫_품목행_끝칸의_엔터는_다음_품목행으로_간다()
+        Using f As New XVATedit With {.oVATedited = New VATedited With {.p수정사유 = 1}, .al입력위치 = New ArrayList}
+            f.Show()
+            Application.DoEvents()
+            Dim grid = f.Fp수정1.Controls.OfType(Of DataGridView)().Single()
+            grid.CurrentCell = grid(30, 13)
+            Application.DoEvents()
+            GetType(DataGridView).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {New KeyEventArgs(Keys.Enter)})
+            Assert.Equal({14, 2}, {f.Fp수정1S.ActiveRowIndex, f.Fp수정1S.ActiveColumnIndex})
+        End Using
+    End Sub
+
 End Class
