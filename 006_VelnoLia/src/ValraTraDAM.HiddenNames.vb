@@ -7,7 +7,7 @@ Partial Class ValraTraDAM
     End Function
     Private NotInheritable Class cZZZZZ
         Public Shared Function dZbwI(ByVal key As String) As Boolean
-            Return False
+            Return HiddenRuntime.e6EgGHlmH(key)
         End Function
     End Class
 End Class

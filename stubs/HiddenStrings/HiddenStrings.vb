@@ -53,7 +53,7 @@ Namespace Global.ed6Ijd6V48tSg9p6EG
         End Function
 
         Private Shared ReadOnly RunOnTrueKeys As New System.Collections.Generic.HashSet(Of String) From {
-            "8pOAumtjfrxFx3", "8pOAumtjfrxFx4", "8pOAumtjfrxFx5", "cuhFpzpqlxmafoakTxhddprmf", "#Tx.m_vb_An9ggHgVnOTS"}
+            "8pOAumtjfrxFx3", "8pOAumtjfrxFx4", "8pOAumtjfrxFx5", "cuhFpzpqlxmafoakTxhddprmf", "#Tx.m_vb_An9ggHgVnOTS", "13400"}
 
         ' For the names that the program uses both for text and as a guard: the numbers up to lastGuard
         ' are the guard's, the others are text.
