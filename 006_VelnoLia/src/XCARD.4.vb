@@ -238,7 +238,7 @@ Partial Public Class XCARD
         If iX > -1 And iY > -1 Then
             ' Clears every selection before marking the found cell, so only one hit is
             ' highlighted.
-            fpS.RemoveSelection(0, 0, fpS.RowCount - 1, fpS.ColumnCount - 1)
+            fpS.RemoveSelection(0, 0, fpS.RowCount, fpS.ColumnCount)
             fpS.SetActiveCell(iX, iY)
             fpS.AddSelection(iX, iY, 1, 1)
             fp.ShowRow(0, iX, VerticalPosition.Center)
