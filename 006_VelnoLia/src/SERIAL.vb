@@ -225,7 +225,7 @@ Public Class SERIAL
         If ei > -1 And eos > -1 Then
             ' Clears all selections, then selects and activates just the found cell and scrolls it
             ' to the middle of the view.
-            Call fpS.RemoveSelection(0, 0, fpS.RowCount - 1, fpS.ColumnCount - 1)
+            Call fpS.RemoveSelection(0, 0, fpS.RowCount, fpS.ColumnCount)
             fpS.SetActiveCell(ei, eos)
             fpS.AddSelection(ei, eos, 1, 1)
             fp.ShowRow(0, ei, FarPoint.Win.Spread.VerticalPosition.Center)
