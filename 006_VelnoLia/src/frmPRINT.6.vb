@@ -306,7 +306,7 @@ Partial Public Class frmPRINT
                 '찾았으면
                 If startRow > -1 And startColumn > -1 Then
                     '찾은곳으로 간다
-                    .RemoveSelection(0, 0, fpS.RowCount - 1, fpS.ColumnCount - 1)
+                    .RemoveSelection(0, 0, .RowCount, .ColumnCount)
 
                     .SetActiveCell(startRow, startColumn)
                     .AddSelection(startRow, startColumn, 1, 1)
