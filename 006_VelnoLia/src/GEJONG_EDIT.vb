@@ -204,7 +204,7 @@ Public Class GEJONG_EDIT
                     .Cells(nnn, 2).Text = bbb : .Cells(nnn, 3).Text = KindStr(drLEFT(GURARR코드정렬(ixx), 2)) '명칭//구분
                 End If
             Next
-            .RemoveSelection(0, 0, .RowCount - 1, .ColumnCount - 1)
+            .RemoveSelection(0, 0, .RowCount, .ColumnCount)
             .SetActiveCell(0, 2)
             .AddSelection(0, 2, 1, 1)
         End With
@@ -449,7 +449,7 @@ Public Class GEJONG_EDIT
         For ix = row To lstItem.RowCount - 1 '찾기는 시작 행 부터
             If drAT(STRT(tb계정과목명.Text), STRT(lstItem.Cells(ix, 2).Text), False) > 0 Then
                 EBLM = True : EnterContoDo = False
-                lstItem.RemoveSelection(0, 0, lstItem.RowCount - 1, lstItem.ColumnCount - 1)
+                lstItem.RemoveSelection(0, 0, lstItem.RowCount, lstItem.ColumnCount)
                 lstItem.SetActiveCell(ix, 2)
                 lstItem.AddSelection(ix, 2, 1, 1)
                 FpItem.ShowRow(0, ix, FarPoint.Win.Spread.VerticalPosition.Top)
