@@ -1215,7 +1215,7 @@ Public Class ITEM_HIS
         End With
         If rowIndex > -1 And columnIndex > -1 Then
             With LstItem
-                .RemoveSelection(0, 0, LstItem.RowCount - 1, LstItem.ColumnCount - 1)
+                .RemoveSelection(0, 0, LstItem.RowCount, LstItem.ColumnCount)
                 .SetActiveCell(rowIndex, columnIndex)
                 .AddSelection(rowIndex, columnIndex, 1, 1)
             End With
