@@ -989,7 +989,7 @@ Public Class GUR_HIS
             If i검색행 > -1 And i검색열 > -1 Then
                 ' Clears the old selection, selects the found cell and scrolls it to the top
                 ' before returning focus to the grid.
-                .RemoveSelection(0, 0, LstItem.RowCount - 1, LstItem.ColumnCount - 1)
+                .RemoveSelection(0, 0, LstItem.RowCount, LstItem.ColumnCount)
                 .SetActiveCell(i검색행, i검색열)
                 .AddSelection(i검색행, i검색열, 1, 1)
                 FpItem.ActiveSheetIndex = spFOUND
