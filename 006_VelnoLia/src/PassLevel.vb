@@ -873,7 +873,7 @@ Public Class PassLevel
         Next
 
         If row > -1 And occur > -1 Then
-            lstItem.RemoveSelection(0, 0, lstItem.RowCount - 1, lstItem.ColumnCount - 1)
+            lstItem.RemoveSelection(0, 0, lstItem.RowCount, lstItem.ColumnCount)
             lstItem.SetActiveCell(row, occur)
             lstItem.AddSelection(row, occur, 1, lstItem.ColumnCount)
             FpItem.ShowRow(0, row, FarPoint.Win.Spread.VerticalPosition.Center)
