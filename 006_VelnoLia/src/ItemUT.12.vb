@@ -4,8 +4,9 @@ Option Explicit On
 Partial Module ItemUT
     ''' <summary>
     ''' Clears the cell and sets the picture style, then loads an image from PHOTO if one is given,
-    ''' or else from the first .jpg in sort order in the photo folder whose name starts with CODE2;
-    ''' if loading fails, the cell is left empty.
+    ''' or else from the first .jpg in sort order in the photo folder whose name is CODE2 or continues
+    ''' it with a character that is not a letter or digit (A12 takes A12.jpg and A12-2.jpg, not
+    ''' A120.jpg); if loading fails, the cell is left empty.
     ''' </summary>
     Public Sub PHOTO인식(ByVal fps As FarPoint.Win.Spread.SheetView, ByVal nRow As Integer, ByVal nCol As Integer, ByVal PHOTO As String, ByVal CODE2 As String)
         Dim pb As PictureBox
@@ -43,10 +44,12 @@ Partial Module ItemUT
             If diTarget.Exists Then
                 Dim x As New ArrayList
                 For Each fiDown As System.IO.FileInfo In diTarget.GetFiles(CODE2 & "*.jpg")
-                    x.Add(fiDown.FullName)
+                    Dim sBase As String = System.IO.Path.GetFileNameWithoutExtension(fiDown.Name)
+                    If sBase.StartsWith(CODE2, StringComparison.OrdinalIgnoreCase) AndAlso (sBase.Length = CODE2.Length OrElse Not Char.IsLetterOrDigit(sBase(CODE2.Length))) Then
+                        x.Add(fiDown.FullName)
+                    End If
                 Next
-                ' Sorting the full names makes the choice stable when several files match the code
-                ' prefix.
+                ' Sorting the full names makes the choice stable when several files match the code.
                 x.Sort()
                 If x.Count > 0 Then
                     ' The cell type is set before loading, so a failed load still leaves an empty
