@@ -216,6 +216,7 @@ Partial Public Class xMEMO_talk
 			' thumbnail bytes Nothing and the post still proceeds.
 			Using ms As New MemoryStream(aung, 0, aung.Length)
 				ms.Write(aung, 0, aung.Length)
+				ms.Position = 0
 				사진 = Image.FromStream(ms, True)
 				사진 = XMEMO.ResizeImage(사진, New Size(77, 60), False)
 			End Using
