@@ -340,6 +340,7 @@ Partial Public Class Desk서비스메신저
 
             Using ms As New System.IO.MemoryStream(JOUN_FILE, 0, JOUN_FILE.Length)
                 ms.Write(JOUN_FILE, 0, JOUN_FILE.Length)
+                ms.Position = 0
                 ' Image.FromStream with validation throws on bytes that are not an image, so the
                 ' catch reports it and no file is written or opened.
                 Image = System.Drawing.Image.FromStream(ms, True)
