@@ -6,8 +6,8 @@ Partial Public Class xMEMO_talk
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Vertical viewport index that the final ShowRow scrolls; it is seeded from the "OS" config
-    ''' value and overridden when notice rows are pinned.
+    ''' Vertical viewport index that the final ShowRow scrolls; it starts at 0, the single pane,
+    ''' and becomes 1 when notice rows are pinned in a split.
     ''' </summary>
     Dim mDefViewport0_StartRow As Integer
     ''' <summary>
@@ -55,7 +55,7 @@ Partial Public Class xMEMO_talk
         ' Any earlier split is removed first, so each resize starts from a single pane before a
         ' split is possibly added again.
         fp.RemoveViewport(1, 2)
-        mDefViewport0_StartRow = IntIF(cfgRead("OS", "", "") = "2K", 0, 1)
+        mDefViewport0_StartRow = 0
 
         If ctm본문공지글상단고정.Checked Then
             고정행수 = 5
