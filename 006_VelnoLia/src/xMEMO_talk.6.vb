@@ -240,7 +240,7 @@ Partial Public Class xMEMO_talk
     End Sub
 
     Private Sub auqs(ByRef 끝도달 As Boolean, ByRef 뷰포트비어있음 As Boolean)
-        If fp.GetViewportBottomRow(0) = fpS.RowCount Or fp.GetViewportBottomRow(1) = fpS.RowCount Then
+        If fp.GetViewportBottomRow(0) = fpS.RowCount - 1 Or fp.GetViewportBottomRow(1) = fpS.RowCount - 1 Then
             끝도달 = True
         Else
             끝도달 = False
