@@ -289,6 +289,7 @@ Partial Public Class XBROW
 
                 Using strm As New MemoryStream(bitmapImage, 0, bitmapImage.Length)
                     strm.Write(bitmapImage, 0, bitmapImage.Length)
+                    strm.Position = 0
                     result = Image.FromStream(strm, True)
 
                     ' The image is shown in a modal ZoomImage window.
