@@ -431,7 +431,7 @@ NEXT_SKEY:
         Dim conn As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.HostConnStr)
         Dim cmd As OleDb.OleDbCommand
         Try
-            conn.Open() : cmd = conn.CreateCommand : cmd.CommandText = sql : cmd.ExecuteNonQuery() : conn.Close()
+            conn.Open() : cmd = conn.CreateCommand : cmd.CommandText = sql : cmd.ExecuteNonQuery()
         Catch ex As Exception
             errMsg = ex.Message : Return False
         Finally
