@@ -144,7 +144,6 @@ Partial Module VatUtil
                     cmd = conn.CreateCommand
                     cmd.CommandText = "update decsoft.DOCUMENTS_Table set IS_IN_USE = 'Y'  where CUST_DOC_ID = " & SEQ
                     cmd.ExecuteNonQuery()
-                    conn.Close()
                     bt실행_Click = "OK"
                 Catch ex As Exception
                     bt실행_Click = "실패입니다" & ex.Message
@@ -167,7 +166,6 @@ Partial Module VatUtil
                     cmd = conn.CreateCommand
                     cmd.CommandText = "update decsoft.DOCUMENTS_Table set IS_IN_USE = 'Y' ,Submitted = 'Y'   where CUST_DOC_ID = " & SEQ
                     cmd.ExecuteNonQuery()
-                    conn.Close()
                     bt실행_Click = "OK"
                 Catch ex As Exception
                     bt실행_Click = "실패2입니다" & ex.Message
