@@ -594,7 +594,6 @@ Partial Public Class VATMULTI
                 FpS.Cells(i, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3479532), True, True)).Text = s(0)
             End If
         Next
-        cn.Close()
         ' The label shows the sums of the rows left after filtering, formatted the same way as the
         ' cells.
         lb합계.Text = "매출액[" + util.TRG(ln공급액, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3479586)).Trim + "] + 부가세[" + util.TRG(ln부가세, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3479598)).Trim + "] = " + util.TRG(ln공급액 + ln부가세, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3479610)).Trim
