@@ -511,7 +511,6 @@ Partial Public Class WONJANG
 				If asgjary3.Item(p) = arvo Then
 					aby = util.drSPLIT(asgjary1.Item(i), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625802), 20, 1000)
 					
-					asgjpart = CInt(util.drVAL(aby(15), True))
 					arwe = CDec(util.drVAL(aby(7), True))
 					
 					' The same combination of fields 6, 4, 5 and 15 is looked up in asgjary2, so the
