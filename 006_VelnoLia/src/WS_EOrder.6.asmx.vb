@@ -293,8 +293,6 @@ Partial Public Class WS_EOrder
 
                 End If
 
-                asii.Conn.Close()
-
                 For i = 0 To rdt.Rows.Count - 1
                     Dim rdt1 As DataRow = rdt.Rows(i)
                     row = dt1.NewRow
