@@ -371,7 +371,6 @@ Partial Public Class WS_EOrder
 
         Try
             command.ExecuteNonQuery()
-            NewConnection.Close()
         Catch ex As Exception
             Dim RRR As String = "실패 생성:" & ex.Message
             Return RRR
