@@ -163,7 +163,6 @@ Partial Public Class WS_TioSeek
         ''====================================================================================================
         ''전표 라인수 만큼 계정라인을 Array 로 압축한다.
         Dim iDxx As Integer
-        Dim prevc3 As Integer = 0
         Dim KeyList As New ArrayList
 
         ' Each row joins the group for its C3 and C4 key. Array slots hold: 0 the account, 1 the
@@ -207,8 +206,6 @@ Partial Public Class WS_TioSeek
                         Arry(1, iDxx) = rowD("C3")
                 End Select
 
-                ' prevc3 records the kind of the most recently created group.
-                prevc3 = Arry(1, iDxx)
                 Arry(2, iDxx) = bb
                 Arry(6, iDxx) = rowD("MOSUB")
                 Arry(8, iDxx) = 0 ' 차변
