@@ -128,7 +128,6 @@ Partial Module WS_Util1
 
                 Return dt
             End If
-            CFConn.Close()
         Catch ex As Exception
             DB에러리포트(YOBUN, xID, "WS Error-2015320-1-!" & ex.Message)
             dr = dt.NewRow
