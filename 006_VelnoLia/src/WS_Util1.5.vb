@@ -171,7 +171,6 @@ GTCO:
 
         dtBAS.Rows.Add(ROW)
 
-        drWeb.Conn.Close()
         Return dtBAS
 
 gtend:
@@ -201,7 +200,6 @@ gtend:
 
             dtBAS.Rows.Add(ROW)
 
-            drWeb.Conn.Close()
             Return dtBAS
 
         End If
@@ -211,7 +209,6 @@ gtend:
         dts.TableName = "ds"
 
         If dts.Rows.Count = 0 Then
-            drWeb.Conn.Close()
             Return dtBAS
         End If
 
@@ -317,8 +314,6 @@ gtend:
 
             dtBAS.Rows.Add(ROW)
         Next
-
-        drWeb.Conn.Close()
 
         Return dtBAS
 
