@@ -93,27 +93,13 @@ Partial Public Class XBROW
         Dim objAdo As OleDbDataAdapter
         Dim objConn As OleDbConnection
         Dim dt As DataTable
-        Dim cap As Object
         Dim str As String
 
         SqlClause = key
 
         Try
             For i = 0 To 4
-                cap = ""
                 newSqlClause = SqlClause
-
-                If i = 0 Then
-                    cap = ""
-                ElseIf i = 1 Then
-                    cap = "수납중 처방항목"
-                ElseIf i = 2 Then
-                    cap = "입원환자 항목"
-                ElseIf i = 3 Then
-                    cap = "퇴원환자 항목"
-                Else
-                    cap = "사용중지 항목"
-                End If
 
 
                 If i = 0 Then
