@@ -247,14 +247,11 @@ Partial Public Class XVAT
                     Try
                         cmd.ExecuteNonQuery()
                     Catch ex As Exception
-                        cn.Close()
                         MsgBox(ex.Message)
                         Exit Sub
                     End Try
                 End If
             Next
-
-            cn.Close()
 
             ' The count is shown only on the file-dialog path; loads from the fixed path finish
             ' without a message.
