@@ -209,10 +209,9 @@ Partial Public Class XVATedit
                 ' omit-date box is unchecked.
                 If 구분 = "세금계산서" Or ck작성일자생략.Checked = False Then
                     변환 = F날짜변환(oFps, 순번)
-                    ' When the second element of F날짜변환's result is "가능", the connection is closed
-                    ' by hand before returning -1; otherwise the first element becomes k9seq.
+                    ' When the second element of F날짜변환's result is "가능", -1 is returned and the
+                    ' Finally closes the connection; otherwise the first element becomes k9seq.
                     If 변환(1) = "가능" Then
-                        conn.Close()
                         Return -1
                     Else : cmd.Parameters("@k9seq" & PSTR(순번)).Value = 변환(0)
                     End If
@@ -266,7 +265,6 @@ Partial Public Class XVATedit
         avtf = cmd.ExecuteScalar
 
         결과 = avtf
-        conn.Close()
         Return 결과
         Finally
             conn.Close()
