@@ -599,10 +599,10 @@ Partial Public Class VATMULTI
         lb합계.Text = "매출액[" + util.TRG(ln공급액, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3479586)).Trim + "] + 부가세[" + util.TRG(ln부가세, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3479598)).Trim + "] = " + util.TRG(ln공급액 + ln부가세, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3479610)).Trim
         apkm()
         apkc(sender, e)
-        ' Restores the search button colours and the cursor once the search completes.
+        ' Restores the search button colours once the search completes; the Finally restores the
+        ' cursor.
         bt검색.BackColor = SystemColors.Control
         bt검색.ForeColor = Black
-        Cursor = Cursors.Arrow
         Finally
             cn.Close()
             Cursor = Cursors.Arrow
