@@ -195,20 +195,14 @@ Partial Public Class Tio전표찾기
             Dim p As Boolean = Not (fps.Cells(0, 0).Value)
             For i As Integer = 0 To fps.RowCount - 1
                 fps.Cells(i, 0).Value = p
-
-                ' Hidden rows are toggled too but are not counted.
-                If fps.Cells(i, 0).Value = True AndAlso fps.Rows(i).Visible Then
-                    cnt선택 = cnt선택 + 1
-                End If
-
-            Next
-        Else
-            For i As Integer = 0 To fps.RowCount - 1
-                If fps.Cells(i, 0).Value = True AndAlso fps.Rows(i).Visible Then
-                    cnt선택 = cnt선택 + 1
-                End If
             Next
         End If
+        ' Hidden rows are toggled too but are not counted.
+        For i As Integer = 0 To fps.RowCount - 1
+            If fps.Cells(i, 0).Value = True AndAlso fps.Rows(i).Visible Then
+                cnt선택 = cnt선택 + 1
+            End If
+        Next
         gb변경항목선택.Enabled = cnt선택 > 0
     End Sub
 
