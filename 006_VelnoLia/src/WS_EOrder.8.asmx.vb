@@ -66,11 +66,7 @@ Partial Public Class WS_EOrder
         dt.TableName = "Jojika"
 
 
-        Try
-            adapter.Fill(dt)
-        Catch ex As Exception
-            Throw
-        End Try
+        adapter.Fill(dt)
 
         For t As Integer = 0 To dt.Columns.Count - 1
             NewColumn = New DataColumn
@@ -222,11 +218,7 @@ Partial Public Class WS_EOrder
         dt.TableName = "Table"
 
 
-        Try
-            adapter.Fill(dt)
-        Catch ex As Exception
-            Throw
-        End Try
+        adapter.Fill(dt)
 
 
         Return dt
