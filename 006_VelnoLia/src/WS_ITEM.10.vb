@@ -99,8 +99,8 @@ ok:
                     ' a character that is not a letter or digit. Part A12 finds A12.jpg and
                     ' A12-2.png, but not A120.jpg. Sorting by full path orders
                     ' them by name, and an error keeps whatever was already collected.
-                    For Each item In dirs.GetFiles(sPhotoName.Trim + "*.*")
-                        Dim sKey As String = sPhotoName.Trim
+                    Dim sKey As String = sPhotoName.Trim
+                    For Each item In dirs.GetFiles(sKey + "*.*")
                         Dim sBase As String = System.IO.Path.GetFileNameWithoutExtension(item.Name)
                         If sBase.StartsWith(sKey, StringComparison.OrdinalIgnoreCase) AndAlso (sBase.Length = sKey.Length OrElse Not Char.IsLetterOrDigit(sBase(sKey.Length))) Then
                             al.Add(item.FullName)
