@@ -409,7 +409,6 @@ Partial Public Class XORDER
 
         ' Re-runs the mode handler, which requeries both grids once the form has loaded.
         ck건별조회_CheckedChanged(sender, e)
-        Me.Cursor = Cursors.Arrow
         Finally
             If xRS IsNot Nothing AndAlso Not xRS.IsClosed Then xRS.Close()
             conn.Close()
