@@ -53,7 +53,7 @@ Public Class GoogleNews
 
                 Labels(j).TabIndex = j
                 ' At most the first 14 characters of the description are shown.
-                Labels(j).Text = (j + 1).ToString & ":" & NewsList(j + 2).InnerText.Substring(0, Math.Min(14, NewsList(j + 2).InnerText.Length)) & "....."
+                Labels(j).Text = (j + 1).ToString & ":" & util.drLEFT(NewsList(j + 2).InnerText, 14) & "....."
                 Me.Controls.Add(Labels(j))
                 AddHandler Labels(j).MouseClick, AddressOf Label_Click
             Next
