@@ -308,7 +308,6 @@ Partial Public Class HABGE
         ' In modes 1 and 2, DAE1 rows 1 to 5 are reloaded from the codes 1 to 5. iROW takes
         ' each record's code, so DAE1 row n holds the record for code n.
         If config.svFACC_JEGO = 1 Or config.svFACC_JEGO = 2 Then
-            iROW = 0
             vrv.CommandText = "select * from 잔액" & drLEFT(vsd, 2) & " where 과목코드 between 1 and 5"
             vrx = vrv.ExecuteReader
             While vrx.Read
@@ -402,7 +401,6 @@ Partial Public Class HABGE
             vrx.Close()
             ' Same reload as at 236, this time filling DAE2 from the second period's table.
             If config.svFACC_JEGO = 1 Or config.svFACC_JEGO = 2 Then
-                iROW = 0
                 vrv.CommandText = "select * from 잔액" & drLEFT(vsf, 2) & " where 과목코드 between 1 and 5"
                 vrx = vrv.ExecuteReader
                 While vrx.Read
