@@ -25,7 +25,6 @@ Public Class ImageDB
     Try
       Dim cache() As Byte
       Dim fs As FileStream
-      Dim pid As Integer
       Dim cmd As OleDbCommand '--AC2000이상 사용시
       cmd = New OleDbCommand
       cmd.Connection = conn
