@@ -741,7 +741,6 @@ Public Class IWOLJEGO
 
 
         fp.EditMode = True '수정가능,불가능
-        Me.Cursor = Cursors.Arrow
     End Sub
 #End Region
 
