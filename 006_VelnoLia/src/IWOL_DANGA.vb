@@ -373,7 +373,6 @@ Public Class IWOL_DANGA
 
     End Sub
     Private Sub SetEndFormUI()
-        Cursor = Cursors.Arrow
         SetEndForm(False)
     End Sub
     Private Sub SetBarStart(ByVal nMax As Integer)
