@@ -372,7 +372,6 @@ YOUNGSIL2:
             If j = -1 Then
                 Cursor = Cursors.Arrow
                 MsgBox(CStr((24084 - 415)))
-                cn.Close()
                 작업모드설정(False)
                 Exit Sub
             End If
