@@ -208,7 +208,8 @@ Partial Public Class J_LandefenCard
                     ' YYYY/MM/DD; shorter text makes Substring throw.
                     Dim tempYMD2 As String = tempYMD.Substring(0, 4) & "/" & tempYMD.Substring(4, 2) & "/" & tempYMD.Substring(6, 2) ' 수령일 YYYY / MM / DD
 
-                    Me.fpS.Cells(i, Me.zke.pos("수령일", True, True)).Value = tempYMD2 & "(" & util.YOIL(Date.Parse(tempYMD2), False) & ")"
+                    Dim 수령요일 As String = util.YOIL(Date.Parse(tempYMD2), False)
+                    Me.fpS.Cells(i, Me.zke.pos("수령일", True, True)).Value = tempYMD2 & "(" & 수령요일 & ")"
 
                     Dim DrCanYMD As String = util.NullToStr(.Item("ZA_drOrdClass"))
                     ' ZA_drOrdClass must be at least 6 characters; characters in pairs are shown
@@ -229,7 +230,7 @@ Partial Public Class J_LandefenCard
                     totalCount = totalCount + 1
 
                     Dim dz1 As Decimal = util.NullToNum(.Item("ZA_drMCU"))
-                    Me.fpS.Cells(i, Me.zke.pos("요일", True, True)).Value = util.YOIL(Date.Parse(tempYMD2), False) ' YOIL
+                    Me.fpS.Cells(i, Me.zke.pos("요일", True, True)).Value = 수령요일 ' YOIL
                     Me.fpS.Cells(i, Me.zke.pos("취소요부", True, True)).Value = IIf(util.NullToStr(.Item("ZA_DrCanYN")) = "Y", "취소", "")
 
                     ' The branch depends on the text already in the 취소요부 cell: cancelled rows show
