@@ -288,14 +288,13 @@ Public Class Jasan
             ' 월계정 과목별 
             sql = getDefaultString(2290218) & drLEFT(YYYYMM1, 2) & getDefaultString(2290372) & drLEFT(YYYYMM1, 5) & getDefaultString(2290422) & YYYYMM2 & getDefaultString(2290454)
 
-            ' If this fill fails, the connection is closed, the UI is reset and the message is
-            ' shown. The method exits without setting xTHRED_END, so no preview opens.
+            ' If this fill fails, the UI is reset, the message is shown and the Finally below closes
+            ' the connection. The method exits without setting xTHRED_END, so no preview opens.
             dko = New System.Data.OleDb.OleDbDataAdapter(sql, cn)
             Dim dkt_월계_과목 As New System.Data.DataTable
             Try
                 dko.Fill(dkt_월계_과목)
             Catch exp As Exception
-                cn.Close()
                 Me.Invoke(New MethodInvoker(AddressOf xxRESETUI))
                 MsgBox(exp.Message)
                 Exit Sub
