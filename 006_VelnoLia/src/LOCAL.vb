@@ -299,8 +299,8 @@ Public Class LOCAL
         Dim F, O3 As Integer
 
         ' Every table's rows are added to the same dt, so rows from all years accumulate. A
-        ' failing query closes the connection, resets the screen, shows the message and leaves the
-        ' worker without finishing the run.
+        ' failing query resets the screen, shows the message and leaves the worker without
+        ' finishing the run; the Finally below closes the connection.
         For X = Me.CH1 To Me.CH2
 
             변환문자 = "SELECT * FROM DISK" & cYY(X) & " WHERE ITEM1=" & CStr(Me.품목코드) & " AND BALDATE>='" & Me.DATE1 & "' AND BALDATE<='" & Me.DATE2 & "' " & TEMP
@@ -308,7 +308,6 @@ Public Class LOCAL
             Try
                 adapter.Fill(dt)
             Catch ex As Exception
-                ConnA.Close()
                 Me.Invoke(New MethodInvoker(AddressOf 작업중단화면))
                 MsgBox(ex.Message)
                 Exit Sub
@@ -339,7 +338,6 @@ Public Class LOCAL
         Next
         ' An empty customer list ends the run with a message instead of a sheet.
         If frm.fpS.RowCount = 0 Then
-            ConnA.Close()
             Me.Invoke(New MethodInvoker(AddressOf 작업중단화면))
             SIGN("그 기간 동안의 자료가 없습니다", 2, "", True, False, True)
             Exit Sub
