@@ -1141,12 +1141,10 @@ Public Class ListDoc
             ' The printer caption uses spLIST.Font while the bitmap uses fntSAngja; the print
             ' time is drawn only when is인쇄일시표시 is set.
             e.Graphics.DrawString(str쇠제목, spLIST.Font, Brushes.Black, CSng(nLeft), nY목록 - nCharV * 1)
+            g2.DrawString(str쇠제목, fntSAngja, Brushes.Black, CSng(nLeft), nY목록 - nCharV * 1)
+
             If is인쇄일시표시 Then
                 e.Graphics.DrawString(str폴더, fntSAngja, Brushes.Black, nAry, nY목록 - nCharV * 1)
-            End If
-
-            g2.DrawString(str쇠제목, fntSAngja, Brushes.Black, CSng(nLeft), nY목록 - nCharV * 1)
-            If is인쇄일시표시 Then
                 g2.DrawString(str폴더, fntSAngja, Brushes.Black, nAry, nY목록 - nCharV * 1)
             End If
 
