@@ -497,7 +497,6 @@ Module MAINUT3
         If util.cfg숫자(FNC_재고사용, 프로그램설정버전, "") = 1 OrElse util.cfg숫자(FNC_전표목록모드, 프로그램설정버전, "") = 1 Then
             If frm.ShowDialog = DialogResult.OK Then
                 r = frm.retArr
-                frm.Dispose()
                 ReDim r1(4)
                 r1(0) = r(0, 0)
                 r1(1) = r(0, 1)
@@ -509,8 +508,8 @@ Module MAINUT3
                 r1(1) = ""
                 r1(2) = ""
                 r1(3) = _re거래처
-                frm.Dispose()
             End If
+            frm.Dispose()
             ' Slot 4 is set after the branch, so OK and cancel both carry the same _re거래처코드. It is
             ' still empty on this path.
             r1(4) = _re거래처코드
@@ -598,7 +597,6 @@ Module MAINUT3
             frm.ShowDialog()
             If frm.DialogResult = DialogResult.OK Then
                 r = frm.retArr
-                frm.Dispose()
                 ReDim r1(4)
                 r1(0) = r(0, 0)
                 r1(1) = r(0, 1)
@@ -610,8 +608,8 @@ Module MAINUT3
                 r1(1) = ""
                 r1(2) = ""
                 r1(3) = _re거래처
-                frm.Dispose()
             End If
+            frm.Dispose()
             r1(4) = _re거래처코드
             Return r1
         End If
