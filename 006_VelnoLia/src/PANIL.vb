@@ -316,7 +316,6 @@ Public Class PANIL
         자료seto.DefaultView.Sort = "BONNO"
 
         If 자료seto.Rows.Count = 0 Then
-            conn.Close()
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             ckBtn(False)
             SIGN("", 2, "전표가 없습니다.", True, False, True)
@@ -367,7 +366,6 @@ Public Class PANIL
             Try
                 자료prov.Fill(dtFILTER)
             Catch e As Exception
-                Call conn.Close()
                 Call ckBtn(False)
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 MsgBox(e.Message)
@@ -420,7 +418,6 @@ Public Class PANIL
             Next
 
             If .fpS.RowCount = 0 Then
-                conn.Close()
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 Call ckBtn(False)
                 SIGN("", 2, "내용이 없습니다.", True, False, True)
@@ -747,8 +744,6 @@ Public Class PANIL
 			.fpS.RowCount = MISU + 1
 
 			If .fpS.RowCount = 0 Then
-				conn.Close()
-
 				Me.Cursor = System.Windows.Forms.Cursors.Arrow
 				Call ckBtn(False)
                 SIGN("", 2, "내용이 없습니다.", True, False, True)
