@@ -299,7 +299,6 @@ Public Class PANIL2
         dv전체.Sort = GetString(2911674)
 
         If DT순번이름.Rows.Count = 0 Then
-            CONN.Close()
             Call P실행중(False)
             Me.Cursor = Cursors.Arrow
             util.SIGN(GetString(2911686), 2, GetString(2911720), True, False, True)
@@ -313,7 +312,6 @@ Public Class PANIL2
             Try
                 DA.Fill(DT전표)
             Catch exp As Exception
-                CONN.Close()
                 Call P실행중(False)
                 Me.Cursor = Cursors.Arrow
                 MsgBox(exp.Message)
