@@ -392,7 +392,6 @@ Partial Public Class PDA
             airp = New DataTable
             dataAdapter.Fill(airp)
         Catch ex As Exception
-            MDB.Close()
             MsgBox(ex.Message)
             Exit Sub
         End Try
