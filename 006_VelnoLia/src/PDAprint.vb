@@ -14,14 +14,12 @@ Public Class PDAprint
         Dim cn As New OleDb.OleDbConnection(config.ConnStr)
         Dim ds As DataTable
         Dim da As OleDbDataAdapter
-        Dim cadpt As OleDbCommandBuilder
         Dim sqlcmd As String = " Select * from printJun "
         Try
         cn.Open()
         da = New OleDbDataAdapter(sqlcmd, cn)
         ' The delete command set here lets da.Update below remove the printed row by its date and
         ' number.
-        cadpt = New OleDbCommandBuilder(da)
         da.DeleteCommand = New OleDbCommand("DELETE FROM printJun WHERE MDate = ? AND MJunNo = ?", cn)
         da.DeleteCommand.Parameters.Add("MDate", OleDbType.VarWChar, 10, "MDate").SourceVersion = DataRowVersion.Original
         da.DeleteCommand.Parameters.Add("MJunNo", OleDbType.Integer, 0, "MJunNo").SourceVersion = DataRowVersion.Original
