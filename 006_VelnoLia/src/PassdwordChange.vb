@@ -41,12 +41,10 @@ Public Class PassdwordChange
             cmdTmp.Parameters.AddWithValue("@사용자ID", tb아이디.Text)
             cmdTmp.ExecuteNonQuery()
             MainUt.F작업로그기록(cn, tb아이디.Text & " 님", "비밀번호변경", False, "", 0, "로그인창에서")
-            cn.Close()
             util.SIGN("정상 처리 되었습니다", 2, "", True, False, True)
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Else  '비번 잘못 입력 
-            cn.Close()
             m_Cnt += 1
             If m_Cnt > 3 Then
                 util.SIGN("로그인 정보가 일치하지 않습니다.프로그램을 종료합니다.", 2, "", True, False, True)
