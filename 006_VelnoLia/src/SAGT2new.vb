@@ -143,7 +143,6 @@ Public Class SAGT2new
             view_before = New DataView(dt2)
             view_before.RowStateFilter = DataViewRowState.CurrentRows
             If view_before.Count = 0 Then
-                cn.Close()
                 MsgBox("부양가족정보가 없습니다. 입력 후 사용 가능합니다.", MsgBoxStyle.Critical, "부양가족 체크")
                 Me.Close()
                 Exit Sub
