@@ -407,7 +407,6 @@ Public Class SASIL
         Try
             DA1.Fill(TB1)
         Catch EX As Exception
-            CNN.Close()
             Me.Cursor = Cursors.Arrow
             ProgMAKE(False)
             MsgBox(EX.Message)
@@ -423,7 +422,6 @@ Public Class SASIL
             Try
                 DA1.Fill(TB3)            ' 미매출
             Catch EX As Exception
-                CNN.Close()
                 ProgMAKE(False)
                 Me.Cursor = Cursors.Arrow
                 MsgBox(EX.Message)
@@ -443,7 +441,6 @@ Public Class SASIL
             Try
                 DA1.Fill(TB4)
             Catch EX As Exception
-                CNN.Close()
                 ProgMAKE(False)
                 Me.Cursor = Cursors.Arrow
                 MsgBox(EX.Message)
@@ -492,7 +489,6 @@ Public Class SASIL
         Next
 
         If frmPRT.fpS.RowCount = 0 Then
-            CNN.Close()
             ProgMAKE(False)
             util.SIGN("현 내  역  없  음!!", 2)
             Exit Sub
