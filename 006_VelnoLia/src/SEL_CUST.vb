@@ -215,7 +215,6 @@ Public Class SEL_CUST
             D1 = util.DTOC(dt미수기준일.Value, False, 0)
             D2 = util.DTOC(dt미수기준일.Value, False, 0)
             If MainUt.MISUCHECK("미수처리", util.MONTHCH2(D1, "D"), Nothing) = False Then
-                OleDbConn1.Close()
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
