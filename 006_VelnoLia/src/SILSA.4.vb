@@ -97,7 +97,6 @@ Partial Public Class SILSA
             Else
                 F버튼(False)
                 Me.Cursor = Cursors.Arrow
-                Connection.Close()
                 Exit Sub
             End If
             Dim 거래처번호 As Integer = util.drVAL(lb거래처코드.Text)
