@@ -398,7 +398,6 @@ Public Class SOYO
                 ' texts.
                 If WORK = 1 Then
                     If nITEMSEL = 0 Then
-                        con.Close()
                         Me.Cursor = Cursors.Arrow
                         util.SIGN("", 2, "", True, False, True)
                         Exit Sub
