@@ -271,7 +271,6 @@ Public Class SMSlogin
             dCmd.Parameters.AddWithValue("@sms패스워드", tb새패스워드.Text)
             dCmd.Parameters.AddWithValue("@식별번호", 번호)
             dCmd.ExecuteNonQuery()
-            dscnn.Close()
             util.SIGN("새패스워드로 변경이 완료되었습니다.", 2, "SMS서버", True, False, True)
             ck패스워드.Checked = False
             tb패스워드.Text = ""
