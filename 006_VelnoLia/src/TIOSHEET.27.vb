@@ -75,7 +75,6 @@ Partial Public Class TIOSHEET
 
         '전자세금계산서 점검및 재발행,세금서만 발행
         If VatUtil.F계산서재발행(pCN, Me.mDate, m, Me.mJunNo, True, iseTAX_SEQ, iseTAX_WAY, autokeyVAT, sTEMP, newTable) = False Then
-            pCN.Close()
             GoNextRow(True, True)
             Exit Sub
         End If
