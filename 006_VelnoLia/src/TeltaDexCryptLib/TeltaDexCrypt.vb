@@ -87,12 +87,10 @@ Public Class TeltaDexCrypt
 		di.WorkingDirectory = config.XDIR & "libnet\"
 		di.WindowStyle = ProcessWindowStyle.Normal
 
-		Dim pro As New Process()
 		' Process.Start returns at once without waiting, so OUTPUT.XML may not be written yet when
 		' this sub ends.
 		Using started As Process = Process.Start(di)
 		End Using
-		pro.Dispose()
 		
 	End Sub
 	
