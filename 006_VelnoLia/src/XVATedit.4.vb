@@ -15,9 +15,9 @@ Partial Public Class XVATedit
     Dim avtw As Boolean
 
     Private Sub Fp수정2_EditModeOn(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fp수정2.EditModeOn
-        ' The editor is recognised by its type name as text, so date cells keep their default look
-        ' and only other editors get the colour and cursor setting.
-        If Fp수정2.EditingControl.ToString <> "FarPoint.Win.Spread.CellType.DateTimeEditor" Then
+        ' The editor is recognised by its type, so date and other cells keep their default look
+        ' and only general editors get the colour and cursor setting.
+        If TypeOf Fp수정2.EditingControl Is FarPoint.Win.Spread.CellType.GeneralEditor Then
             With CType(Fp수정2.EditingControl, FarPoint.Win.Spread.CellType.GeneralEditor)
                 .BackColor = Color.GreenYellow : .EditModeCursorPosition = CType(4, FarPoint.Win.EditModeCursorPosition)
             End With
@@ -277,7 +277,7 @@ Partial Public Class XVATedit
         ' Cancel.
         Dim OBno As Integer = avud(Fp수정1S, "수정1")
         If OBno > 0 Then
-            oXVAT.F읽기("b.XV_REC='" & OBno)
+            oXVAT.F읽기("b.XV_REC=" & OBno)
             ' Issuance runs only when the filter finds exactly one row; otherwise the list is
             ' reloaded unfiltered.
             If oXVAT.fpS.RowCount = 1 Then
@@ -313,7 +313,7 @@ Partial Public Class XVATedit
             If 거래내용구분.Trim <> "" Or avsa <> 0 Or avsc <> 0 Or avsd <> 0 Or avse <> 0 Then
                 If svMsg = "입력완료_수정2" OrElse ck작성일자생략.Checked = 0 Then
                     Dim rvC As String() = F날짜변환(oFps, i)
-                    If rvC(1) = "NO_" Then
+                    If rvC(1).StartsWith("ERR_") Then
                         Return False
                     End If
                 End If
@@ -324,7 +324,7 @@ Partial Public Class XVATedit
     Private Sub bt저장후전자발행_수정2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장후전자발행_수정2.Click
         Dim 구분1 As String = drLEFT(Fp수정1S.Cells(10, 25).Text, 1)
         Dim 거래일자1 As String = Fp수정1S.Cells(10, 0).Text
-        구분1 = StrIF(구분1 = "", "수", 구분1)
+        구분1 = StrIF(구분1 = "", "세", 구분1)
 
         If 구분1 <> "수" AndAlso tb당초승인번호1.Text.Trim.Length > 0 AndAlso tb당초승인번호1.Text.Trim.Length <> 24 Then
             MsgBox("올바른 승인번호가 아닙니다", MsgBoxStyle.Information, tb당초승인번호1.Text) : Exit Sub
