@@ -290,6 +290,10 @@ Partial Public Class Desk특수업종
             DCMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message & " [저장 실패]")
+        Finally
+            DCMD.Dispose()
+            DC1.Close()
+            DC1.Dispose()
         End Try
 
         ' The refresh flag is set and jsd("") is called whether or not the ledger insert
