@@ -22,6 +22,7 @@ Public Class 타이머
 
         If util.drVAL(lb타이머.Text, True) <= 0 Then
             Timer1.Stop()
+            bt시작.Text = "시작"
             Application.SetSuspendState(PowerState.Suspend, True, True)
         End If
     End Sub
