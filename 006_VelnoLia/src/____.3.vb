@@ -15,37 +15,37 @@ Public Class 윤건용코드
         본사품목이월삽입쿼리 = "INSERT ITEM" & 이월년도 & " " & _
                             "SELECT BUILDING, GWCODE,  PSCODE, 0 AS QTYIN, 0 AS QTYOUT, " & _
                             "(SELECT CASE WHEN QTYIN  -  QTYOUT IS NULL THEN SUM(0) ELSE SUM(QTYIN - QTYOUT) END " & _
-                            "FROM ITEMN" & 전년도 & " A WHERE A.PSCODE = ITEM" & 전년도 & ".PSCODE " & _
+                            "FROM ITEMN" & 전년도 & " A WHERE A.PSCODE = ITEM.PSCODE " & _
                             "GROUP BY A.PSCODE) AS QY,  I, WIDAE, PBIL, CLIENTCODE  FROM ITEM"
     End Function
     ''' <summary>
     ''' Builds a batch of two INSERT statements. The first reads the previous year's ITEM, ITEMPRN
-    ''' and ITEMN tables and also writes into ITEM for that same year, because 이월년도 is reassigned
-    ''' below. The second fills the named QJEGO table from QJEGO totals grouped by PSCODE and
+    ''' and ITEMN tables and writes into ITEM for the carry-over year.
+    ''' The second fills the named QJEGO table from QJEGO totals grouped by PSCODE and
     ''' building.
     ''' </summary>
     Public Function 지점품목이월재고쿼리2(ByVal 이월년도 As String, ByVal QJEGO테이블명2 As String) As String
 
-        ' Once the parameter is reassigned, every later use of 이월년도 here means the previous year,
-        ' so with "24" both table suffixes become "23".
+        ' 이월년도 keeps the carry-over year for the insert target, while 전년도명 holds the previous
+        ' year, so with "24" the target is ITEM24 and the source table suffixes become "23".
         Dim 전년도 As Integer
 
         전년도 = Convert.ToInt16(이월년도) - 1
-        이월년도 = 전년도.ToString("")
+        Dim 전년도명 As String = 전년도.ToString("")
 
         지점품목이월재고쿼리2 = _
                             "INSERT ITEM" & 이월년도 & " " & _
                             "SELECT BUILDING, GWCODE,  PSCODE, 0 AS QTYIN, 0 AS QTYOUT, " & _
                             "(SELECT ISNULL(SUM(CASE WHEN QTYIN  IS NULL THEN 0  ELSE QTYIN END),0) + ISNULL(SUM(CASE WHEN QTYOUT  IS NULL THEN 0 ELSE QTYOUT END),0) " & _
-                            "FROM ITEMPRN" & 이월년도 & " A WHERE A.PSCODE = ITEM" & 이월년도 & ".PSCODE), " & _
+                            "FROM ITEMPRN" & 전년도명 & " A WHERE A.PSCODE = ITEM" & 전년도명 & ".PSCODE), " & _
                             "(SELECT CASE WHEN QTYIN - QTYOUT IS NULL THEN SUM(0) ELSE SUM(QTYIN - QTYOUT) END  " & _
-                            "FROM ITEMN" & 이월년도 & " A WHERE A.PSCODE = ITEM" & 이월년도 & ".PSCODE " & _
-                            "GROUP BY A.GWCODE) AS QY, ITEM" & 이월년도 & ".I, WIDAE, PBIL, CLIENTCODE  " & _
-                            "FROM ITEM" & 이월년도 & " " & _
+                            "FROM ITEMN" & 전년도명 & " A WHERE A.PSCODE = ITEM" & 전년도명 & ".PSCODE " & _
+                            "GROUP BY A.GWCODE) AS QY, ITEM" & 전년도명 & ".I, WIDAE, PBIL, CLIENTCODE  " & _
+                            "FROM ITEM" & 전년도명 & " " & _
                             "INSERT " & QJEGO테이블명2 & " " & _
                             "SELECT BUILDING, GWCODE,  PSCODE, 0 AS QTYIN, 0 AS QTYOUT, " & _
                             "(SELECT CASE WHEN QTYIN + QTYOUT IS NULL THEN SUM(0) ELSE SUM(QTYIN + QTYOUT ) END  " & _
-                            "FROM QJEGO A WHERE A.PSCODE = " & QJEGO테이블명2 & ".PSCODE " & _
+                            "FROM QJEGO A WHERE A.PSCODE = ITEM.PSCODE " & _
                             "GROUP BY A.PSCODE, A.BUILDING) AS QY,  I, WIDAE, PBIL, CLIENTCODE  " & _
                             "FROM ITEM"
     End Function
@@ -68,8 +68,8 @@ Public Class 윤건용코드
                             " S ON (S.PSCODE = A.PSCODE) ORDER BY A.PSCODE"
     End Function
     ''' <summary>
-    ''' Same two-statement batch as 지점품목이월재고쿼리2, but the first INSERT targets ITEM plus the
-    ''' carry-over year and matches ITEMPRN and ITEMN rows on both PSCODE and GWCODE. The second
+    ''' Same two-statement batch as 지점품목이월재고쿼리2, whose first INSERT also targets ITEM plus the
+    ''' carry-over year, but it matches ITEMPRN and ITEMN rows on both PSCODE and GWCODE. The second
     ''' INSERT reads from ITEM plus the carry-over year instead of ITEM.
     ''' </summary>
     Public Function 지점품목이월삽입쿼리2(ByVal 이월년도 As String, ByVal QJEGO테이블명2 As String) As String
@@ -93,7 +93,7 @@ Public Class 윤건용코드
                                 "INSERT " & QJEGO테이블명2 & " " & _
                                 "SELECT BUILDING, GWCODE,  PSCODE, 0 AS QTYIN, 0 AS QTYOUT, " & _
                                     "(SELECT CASE WHEN QTYIN + QTYOUT IS NULL THEN SUM(0) ELSE SUM(QTYIN + QTYOUT ) END  " & _
-                                       "FROM QJEGO A WHERE A.PSCODE = " & QJEGO테이블명2 & ".PSCODE " & _
+                                       "FROM QJEGO A WHERE A.PSCODE = ITEM" & 이월년도 & ".PSCODE " & _
                                  "GROUP BY A.PSCODE, A.BUILDING) AS QY,  I, WIDAE, PBIL, CLIENTCODE  " & _
                                  "FROM ITEM" & 이월년도
     End Function
