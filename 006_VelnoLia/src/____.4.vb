@@ -178,8 +178,11 @@ Public Class GuraeGet통장
         Me.Cursor = Cursors.WaitCursor
 
 
-        ' The save always opens ConnStr, even when Loadcombo used a connection chosen by multi.
+        ' The save opens the same connection that Loadcombo used, chosen by multi.
         Dim conn As New OleDb.OleDbConnection(ConnStr)
+        If multi > 0 Then
+            conn = New OleDb.OleDbConnection(config.al멀티커넥션(multi)(1))
+        End If
         conn.Open()
 
 
@@ -189,11 +192,20 @@ Public Class GuraeGet통장
 
         myCadr = New OleDb.OleDbCommandBuilder(myDa)
         dt = New DataTable
-        myDa.Fill(dt)
+        Try
+            myDa.Fill(dt)
+        Catch
+            conn.Close()
+            Throw
+        End Try
         dtlen = dt.Rows.Count
         If dtlen = 0 Then
+            conn.Close()
             Me.Cursor = Cursors.Arrow
             MsgBox("저장할수 자료가 없습니다!!!", vbCritical)
+            DialogResult = Windows.Forms.DialogResult.Cancel
+            Close()
+            Exit Sub
         Else
 
             With dt.Rows(0)
@@ -452,6 +464,7 @@ next01:
         ' The bank name is copied only when the lookup dialog reports that it was saved.
         If bank.isSaved Then
             tb계좌개설은행.Text = bank.send은행명
+            myText2 = tb계좌개설은행.Text
 
             If myText <> myText2 Then
                 isComboChanged = True
