@@ -42,7 +42,7 @@ Partial Public Class Tio전표찾기
         ' of a new record.
         xG = ILUTIL.F계정2전표종류(xG)
 
-        xValue = fps.Cells(nRow, xp.pos("거래사실확인", True, True)).Value
+        xValue = fps.Cells(nRow, xp.pos("원격전표전송", True, True)).Value
 
         x거래내역ID = CInt(util.drVAL(fps.Cells(nRow, xp.pos("거래내역ID", True, True)).Text, True))
         xStr3 = ""
