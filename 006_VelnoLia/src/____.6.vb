@@ -40,6 +40,7 @@ Public Class 날씨환율
     Private mt_read As System.Threading.Thread
 
     Dim fp_환율 As fp유틸
+    Dim m_요일폰트 As Font
 
 #Region "초기화"
     Sub New()
@@ -534,8 +535,11 @@ Public Class 날씨환율
         Dim iBUTTON_H As Integer = 70
 
 
-        ' Removes the buttons and labels from the previous call before new ones are added.
-        Me.pbx날씨.Controls.Clear()
+        ' Removes and disposes the buttons and labels from the previous call before new ones are added.
+        Do While Me.pbx날씨.Controls.Count > 0
+            Me.pbx날씨.Controls(0).Dispose()
+        Loop
+        If m_요일폰트 IsNot Nothing Then m_요일폰트.Dispose()
         Dim lbTODAY As New Label
         Dim lbTMR As New Label
         Dim lbAFT As New Label
@@ -546,7 +550,8 @@ Public Class 날씨환율
 
         lbTODAY.Parent = Me.pbx날씨
         lbTODAY.AutoSize = True
-        lbTODAY.Font = New Font(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3931664), 9, FontStyle.Bold)
+        m_요일폰트 = New Font(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3931664), 9, FontStyle.Bold)
+        lbTODAY.Font = m_요일폰트
         lbTODAY.BackColor = Color.Transparent
         Me.pbx날씨.Controls.Add(lbTODAY)
 
