@@ -648,7 +648,8 @@ Public Class 예약거래
                         al당일대상autokey.Add(mCust)
                         Exit Sub
                     End If
-                    mLastDate = mLastDate.AddMonths(1)
+                    nn2 += 1
+                    mLastDate = mBaseday.AddMonths(nn2)
 
                 Case 4
                     If DTOC(전표날짜휴일적용변환(gbookInfo, mLastDate), False, 0) = DTOC(mCheckDay, False, 0) Then
@@ -662,25 +663,31 @@ Public Class 예약거래
                         al당일대상autokey.Add(mCust)
                         Exit Sub
                     End If
-                    mLastDate = mLastDate.AddMonths(3)
+                    nn2 += 1
+                    mLastDate = mBaseday.AddMonths(nn2 * 3)
 
                 Case 6
                     If DTOC(전표날짜휴일적용변환(gbookInfo, mLastDate), False, 0) = DTOC(mCheckDay, False, 0) Then
                         al당일대상autokey.Add(mCust)
                         Exit Sub
                     End If
-                    mLastDate = mLastDate.AddMonths(6)
+                    nn2 += 1
+                    mLastDate = mBaseday.AddMonths(nn2 * 6)
 
                 Case 7
+                    예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
                     Exit Sub
 
                 Case 8
+                    예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
                     Exit Sub
 
                 Case 9
+                    예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
                     Exit Sub
 
                 Case 10
+                    예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
                     Exit Sub
 
             End Select
@@ -839,10 +846,11 @@ Public Class 예약거래
                 mFpCheck카운트 += 1
                 m예약정보 = fps.Cells(i, p_fp유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958056), True, True)).Text
                 m_GTIT_BOOK_INFO.Decoding(m예약정보)
-                If bln첫경고 AndAlso drLEFT(m_GTIT_BOOK_INFO.최근저장일시, 10) = DTOC4(dt전표저장일.Value, False) AndAlso _
-                    MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958078) & CStr(i + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958138), MsgBoxStyle.YesNo, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958176)) <> MsgBoxResult.Yes Then
+                If bln첫경고 AndAlso drLEFT(m_GTIT_BOOK_INFO.최근저장일시, 10) = DTOC4(dt전표저장일.Value, False) Then
                     bln첫경고 = False
-                    Exit Sub
+                    If MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958078) & CStr(i + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958138), MsgBoxStyle.YesNo, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958176)) <> MsgBoxResult.Yes Then
+                        Exit Sub
+                    End If
                 End If
             End If
         Next
@@ -871,10 +879,11 @@ Public Class 예약거래
                 mFpCheck카운트 += 1
                 m예약정보 = fps.Cells(i, p_fp유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958328), True, True)).Text
                 m_GTIT_BOOK_INFO.Decoding(m예약정보)
-                If bln첫경고 AndAlso drLEFT(m_GTIT_BOOK_INFO.최근저장일시, 10) = DTOC4(dt전표저장일.Value, False) AndAlso _
-                    MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958350) & CStr(i + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958410), MsgBoxStyle.YesNo, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958448)) <> MsgBoxResult.Yes Then
+                If bln첫경고 AndAlso drLEFT(m_GTIT_BOOK_INFO.최근저장일시, 10) = DTOC4(dt전표저장일.Value, False) Then
                     bln첫경고 = False
-                    Exit Sub
+                    If MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958350) & CStr(i + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958410), MsgBoxStyle.YesNo, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958448)) <> MsgBoxResult.Yes Then
+                        Exit Sub
+                    End If
                 End If
             End If
         Next
@@ -907,10 +916,11 @@ Public Class 예약거래
                 mFpCheck카운트 += 1
                 m예약정보 = fps.Cells(i, p_fp유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958620), True, True)).Text
                 m_GTIT_BOOK_INFO.Decoding(m예약정보)
-                If bln첫경고 AndAlso drLEFT(m_GTIT_BOOK_INFO.최근저장일시, 10) = DTOC4(dt전표저장일.Value, False) AndAlso _
-                    MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958642) & CStr(i + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958702), MsgBoxStyle.YesNo, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958740)) <> MsgBoxResult.Yes Then
+                If bln첫경고 AndAlso drLEFT(m_GTIT_BOOK_INFO.최근저장일시, 10) = DTOC4(dt전표저장일.Value, False) Then
                     bln첫경고 = False
-                    Exit Sub
+                    If MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958642) & CStr(i + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958702), MsgBoxStyle.YesNo, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3958740)) <> MsgBoxResult.Yes Then
+                        Exit Sub
+                    End If
                 End If
             End If
         Next
@@ -974,6 +984,7 @@ Public Class 예약거래
 
         dadb = New OleDbConnection(config.ConnStr)
         dadb.Open()
+        Try
         cmd전표 = dadb.CreateCommand()
         cmd전표.Parameters.Add(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3959202), OleDbType.Integer)
         cmd전표.Parameters.Add(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3959214), OleDbType.Integer)
@@ -1006,6 +1017,7 @@ Public Class 예약거래
             m전표.mDate = DTOC(dt전표저장일.Value, False, 0)
             mNewJunNo = m전표.F신규번호(dadb, m전표.mDate, "", "", True)
             m전표.mJunNo = mNewJunNo
+            mSeq = 0
             m전표.F전표보호(dadb, False)
             For i = 0 To dt선택분류표.DefaultView.Count - 1
                 Dim drv As DataRowView = dt선택분류표.DefaultView(i)
@@ -1071,7 +1083,9 @@ Public Class 예약거래
             End If
             al대상기간별cust.Add(m전표.mDate & drSTR(m전표.mJunNo, 5))
         Next
-        dadb.Close()
+        Finally
+            dadb.Close()
+        End Try
         Return True
     End Function
 
