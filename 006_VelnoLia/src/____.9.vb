@@ -14,7 +14,9 @@ Public Class 화면캡쳐
     ''' </summary>
     Public sv필드 As String = ""
     Private Sub bt캡쳐화면저장_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt캡쳐화면저장.Click
-        Dim bm As Bitmap
+        Dim bm As Bitmap = Nothing
+        Dim mstream As MemoryStream = Nothing
+        Dim connlocal As OleDbConnection = Nothing
         Try
             bm = New Bitmap(캡쳐영역.Width, 캡쳐영역.Height)
             Dim g As Graphics = Graphics.FromImage(bm)
@@ -24,10 +26,10 @@ Public Class 화면캡쳐
                              New Point(0, 0), bm.Size)
             g.Dispose()
 
-            Dim mstream As New MemoryStream
+            mstream = New MemoryStream
             bm.Save(mstream, Imaging.ImageFormat.Png)
 
-            Dim connlocal As New OleDbConnection(config.ConnStr)
+            connlocal = New OleDbConnection(config.ConnStr)
             connlocal.Open()
             Dim cmd2 As OleDbCommand = connlocal.CreateCommand
 
@@ -39,8 +41,8 @@ Public Class 화면캡쳐
             da.Fill(ds)
             If ds.Rows.Count > 0 Then
                 sv = "update CUSTOMER_PERSONAL set 이미지=? where CUSULANID=?"
-                ' The update's key comes from the found row's 필드명 column, not from sv필드.
-                svID = ds.Rows(0).Item("필드명")
+                ' The update's key is the same customer key used for the lookup.
+                svID = sv필드
             Else
                 sv = "insert into CUSTOMER_PERSONAL (이미지,CUSULANID) values (?,?)"
                 svID = sv필드
@@ -53,17 +55,18 @@ Public Class 화면캡쳐
             cmd2.Parameters.AddWithValue("@CUSULANID", svID)
             cmd2.CommandText = sv
             cmd2.ExecuteNonQuery()
-            connlocal.Close()
-            mstream.Dispose()
 
             '끝내기
-            bm.Dispose()
             MsgBox("저장되었습니다.", MsgBoxStyle.Information, sv필드)
             ' When the form was shown as a dialog, this closes it and returns OK.
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
             ' On any failure the form stays open so the user can retry.
             MsgBox("오류" & ex.ToString)
+        Finally
+            If connlocal IsNot Nothing Then connlocal.Dispose()
+            If mstream IsNot Nothing Then mstream.Dispose()
+            If bm IsNot Nothing Then bm.Dispose()
         End Try
     End Sub
 
