@@ -189,7 +189,7 @@ Partial Public Class Desk교육관리
                 Dim str소속 As String = fpS.Cells(i, hjd.pos("소속", True, True)).Text
                 Dim str휴대폰1 As String = fpS.Cells(i, hjd.pos("휴대폰1", True, True)).Text
                 Dim str휴대폰2 As String = fpS.Cells(i, hjd.pos("휴대폰2", True, True)).Text
-                transno = fpS.Cells(i, hjd.pos("전표번호", True, True)).Text
+                transno = Val(fpS.Cells(i, hjd.pos("전표번호", True, True)).Text)
 
                 ' Rows without a 거래처코드 are skipped even when they are checked.
                 If code <> "" Then
@@ -293,6 +293,7 @@ Partial Public Class Desk교육관리
             ' An exception ends the loop. Rows already inserted stay, since no transaction wraps
             ' the loop.
             MsgBox(ex.Message)
+            Exit Sub
         Finally
             conn.Close()
         End Try
@@ -369,6 +370,7 @@ Partial Public Class Desk교육관리
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         Finally
             conn.Close()
         End Try
