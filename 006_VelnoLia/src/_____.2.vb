@@ -140,7 +140,7 @@ Partial Public Class DB등록
 
 			Dim WS = New peltefen80_1443_WS_shop.WS_Shop
 			' Single quotes in the web ID are doubled before it is placed in the WHERE text.
-			dlw = WS.WBINF("WHERE WEB사용자ID='" + dlq.Replace("'", "''"))
+			dlw = WS.WBINF("WHERE WEB사용자ID='" + dlq.Replace("'", "''") + "'")
 
 			If dlw.Rows.Count > 0 Then
 				bt웹적용.Text = "적용"
