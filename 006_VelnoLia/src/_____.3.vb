@@ -48,16 +48,16 @@ Partial Public Class Desk통화관리창
             End If
         Next
 
-        ' config.xBUSY고객지원부 and config.xBUSY영업부 still hold the free counts from the previous call
-        ' here, because they are overwritten only further down. The available labels therefore
-        ' show last call's free count plus this call's busy count. The Integer sums reach Text
-        ' through VB's implicit conversion.
-        lb통화가능고객.Text = config.xBUSY고객지원부 + 숫자_고객
-        lb통화가능영업.Text = config.xBUSY영업부 + 숫자_영업
-        lb통화가능전체.Text = config.xBUSY고객지원부 + config.xBUSY영업부 + 숫자_고객 + 숫자_영업
+        ' The available labels use this call's free counts (nPOOL, nPOOL대기) plus this call's busy
+        ' count; config.xBUSY고객지원부 and config.xBUSY영업부 still hold the previous call's free counts
+        ' here, as they are overwritten only further down. The Integer sums reach Text through VB's
+        ' implicit conversion.
+        lb통화가능고객.Text = nPOOL + 숫자_고객
+        lb통화가능영업.Text = nPOOL대기 + 숫자_영업
+        lb통화가능전체.Text = nPOOL + nPOOL대기 + 숫자_고객 + 숫자_영업
 
         lb통화중.Text = 숫자_고객 + 숫자_영업
-        lb통화대기.Text = config.xBUSY고객지원부 + config.xBUSY영업부
+        lb통화대기.Text = nPOOL + nPOOL대기
 
         ' The free counts are stored only after the labels are drawn, so every later step in this
         ' method (button captions, visibility, the Select Case) uses the fresh values. Example: 5
@@ -237,7 +237,7 @@ Partial Public Class Desk통화관리창
 
     Private Sub ctm최근검색_add(ByVal 고객명 As String, ByVal tel전화번호 As String)
         Dim cTEMP As String
-        cTEMP = 고객명 + "   (" + tel전화번호
+        cTEMP = 고객명 + "   (" + tel전화번호.Replace("-", "")
         ' Nothing changes when the entry equals the current top item or the number is blank. This
         ' avoids duplicating a repeated search at the top.
         If ctm최근검색1.Text = cTEMP Or tel전화번호.Trim = "" Then Exit Sub
@@ -285,7 +285,7 @@ Partial Public Class Desk통화관리창
             cmd.Fill(dt통화로그)
 
             ' Per-person counts are cleared before refilling. Each grouped result row whose 지급자
-            ' appears in 인원로그지급콜수목록 adds one to that person's slot. Rows with unknown names are
+            ' appears in 인원로그지급콜수목록 adds its 지급콜수 to that person's slot. Rows with unknown names are
             ' skipped for counting, but their time still goes into the sum.
             arrIntFILL(인원로그지급콜수, 0)
             nTOTALLOG지급콜수 = 0
@@ -294,8 +294,8 @@ Partial Public Class Desk통화관리창
                 nPos = Array.IndexOf(인원로그지급콜수목록, dt통화로그.Rows(nRow)("지급자"))
 
                 If nPos > -1 Then
-                    인원로그지급콜수(nPos) += 1
-                    nTOTALLOG지급콜수 = nTOTALLOG지급콜수 + 1
+                    인원로그지급콜수(nPos) += CInt(dt통화로그.Rows(nRow)("지급콜수"))
+                    nTOTALLOG지급콜수 = nTOTALLOG지급콜수 + CInt(dt통화로그.Rows(nRow)("지급콜수"))
 
                 End If
 
