@@ -482,6 +482,7 @@ Partial Public Class 입출고검수
     ''' </summary>
     Private Sub bt검수완료_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검수완료.Click
         Dim conn As New OleDbConnection(ConnStr)
+        Try
         conn.Open()
         ' Runs the check and then the save for each loaded order, in order, over one shared open
         ' connection.
@@ -495,7 +496,9 @@ Partial Public Class 입출고검수
                 F전표상세입력(conn, i)
             End If
         Next
+        Finally
         conn.Close()
+        End Try
         검수수정됨 = False
         SIGN("검수완료", 2, "검수가 완료되었습니다.", True, False, True)
         ' 검수수정됨 was cleared just before this call, so the reset skips the cancel prompt and
