@@ -68,15 +68,15 @@ Partial Public Class 입출고검수
                     & "" & Vals3_3050_cust(r) & "," _
                     & "" & Vals3_3050_sa(r) & "," _
                     & "?," _
+                    & "?," _
                     & "'" & mBio1trDate & "'," _
                     & "'" & mBio1trTime & "'," _
                     & "?," _
-                    & "?," _
                     & "0" _
                     & ")"
-                cmd.Parameters.AddWithValue("@주문번호", Vals3_주문번호(r))
                 cmd.Parameters.AddWithValue("@trdiv", mTRDIV)
                 cmd.Parameters.AddWithValue("@drdiv", mDRDIV)
+                cmd.Parameters.AddWithValue("@주문번호", Vals3_주문번호(r))
 
                 mSQL = cmd.CommandText
                 cmd.ExecuteNonQuery()
@@ -295,7 +295,7 @@ sprice,petcno,petno,payed,tqty,totprice,ioprice,sano,bigo1,iotax,bigo2,intline,f
                 IF주문 = mOBJ(r).DefaultView.Find(dr주문비교)
                 ' Rows with no quantity or no matching order line are skipped without any update.
                 If (검수량 > 0) And (IF주문 > -1) Then
-                    Dim dr As DataRow = mOBJ(r).Rows(IF주문)
+                    Dim dr As DataRow = mOBJ(r).DefaultView(IF주문).Row
                     dta비고.Decoding(NullToStr(dr("bigo2")))
                     ' The quantity builds up across inspections: 5 already recorded plus 3 now
                     ' stores 8.
