@@ -153,14 +153,15 @@ Public Class 포인트관리
         ocm.Parameters.Add("@F_처리구분", OleDb.OleDbType.Integer).Value = 91
         ocm.Parameters.Add("@F_거래처코드", OleDb.OleDbType.Integer).Value = p거래처코드
         ocm.Parameters.Add("@F_결산일구분", OleDb.OleDbType.Integer).Value = 3
-        ocm.Parameters.Add("@F_비고14", OleDb.OleDbType.VarChar, 255).Value = "통합포인트관리"
-        ocm.Parameters.Add("@F_중량", OleDb.OleDbType.Decimal).Value = 0
-        ocm.Parameters.Add("@F_수량", OleDb.OleDbType.Decimal).Value = 1
-        ocm.Parameters.Add("@F_부피", OleDb.OleDbType.Decimal).Value = 0
-        ocm.Parameters.Add("@F_박스수량", OleDb.OleDbType.Decimal).Value = 0
         ocm.Parameters.Add("@F_영업부코드", OleDb.OleDbType.Integer).Value = config.cfg영업고정코드
         ocm.Parameters.Add("@F_담당자코드", OleDb.OleDbType.Integer).Value = 0
+        ocm.Parameters.Add("@F_비고14", OleDb.OleDbType.VarChar, 255).Value = "통합포인트관리"
         ocm.Parameters.Add("@F_단가", OleDb.OleDbType.Decimal).Value = 0
+        ocm.Parameters.Add("@F_수량", OleDb.OleDbType.Decimal).Value = 1
+        ocm.Parameters.Add("@F_중량", OleDb.OleDbType.Decimal).Value = 0
+        ocm.Parameters.Add("@F_부피", OleDb.OleDbType.Decimal).Value = 0
+        ocm.Parameters.Add("@F_박스수량", OleDb.OleDbType.Decimal).Value = 0
+        ocm.Parameters.Add("@F_입력일시", OleDb.OleDbType.VarChar, 255).Value = TimeStamp()
         ocm.Parameters.Add("@F_회계처리", OleDb.OleDbType.VarChar, 255).Value = TimeStamp()
         ocm.Parameters.Add("@F_부가세여부", OleDb.OleDbType.Integer).Value = 0
         ocm.Parameters.Add("@F_포인트", OleDb.OleDbType.Integer).Value = drVAL(tb포인트추가.Text, True)
@@ -170,7 +171,7 @@ Public Class 포인트관리
                           " F_영업부코드,F_담당자코드,F_비고14,F_단가,F_수량,F_중량,F_부피,F_박스수량," & _
                           " F_입력일시,F_회계처리,F_부가세여부,F_포인트)" & _
                           " VALUES (?,?,?,?,?,?," & _
-                            REPL("?,", 16) & _
+                            REPL("?,", 11) & _
                           "?)"
         ' On success, the history and the total are reloaded on the same connection so the new
         ' slip is counted. If the insert throws, neither refresh runs. Finally closes the
