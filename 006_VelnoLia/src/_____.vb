@@ -186,7 +186,7 @@ Public Class C거래명세표
 
         ' All three header values come from row 0 of FpsDB. no1 converts the cell text to Integer
         ' implicitly, so a non-numeric 번호 throws here.
-        Dim strCODE As String = FpsDB.Cells(0, fDB.pos("매출일자", True, True)).Text, strYMD As String = FpsDB.Cells(0, fDB.pos("매출코드", True, True)).Text _
+        Dim strCODE As String = FpsDB.Cells(0, fDB.pos("매출코드", True, True)).Text, strYMD As String = FpsDB.Cells(0, fDB.pos("매출일자", True, True)).Text _
         , no1 As Integer = FpsDB.Cells(0, fDB.pos("번호", True, True)).Text
 
         ' The third subtitle line joins strYMD, the weekday from YOIL(CTOD(strYMD)) and the
@@ -243,17 +243,17 @@ Public Class C거래명세표
                 ' Every later read takes values from this array by position, so slot order must
                 ' match the unpacking after the sort. qty부가 fills both slot 6 and slot 15.
                 arrDATA.Add(New Object() {WIpu, ENu, BUN, JET, p품명, p규격, qty부가, d단가, 업소, 비고, p단위, d세액, p총액, d공액, p트랜젝션0입1출2, qty부가, GYU, p이전전표, d수량, p총수량, p총중량, 상품명, 주})
-                ' Every key ends in drSTR(rowx, 5), and after the sort its last five characters
+                ' Every key ends in drSTR(arrDATA.Count - 1, 5), and after the sort its last five characters
                 ' are read back as the index into arrDATA. The prefix decides the order, and the
                 ' tail locates the data. Lines with ENu ≤ 0, or whose ENu is in x특수목적품목코드, get an
                 ' "@" prefix instead of a lookup-based one. Case Else sorts by row alone.
                 Select Case cfg숫자(xxTRACECD)
-                    Case 1 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(p총수량 & p총중량 & drSTR(rowx, 5)) Else arrSEQ.Add("@" & drSTR(rowx, 5))
-                    Case 2 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(상품명 & drSTR(rowx, 5)) Else arrSEQ.Add("@" & drSTR(rowx, 5))
-                    Case 3 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(주 & p총수량 & p총중량 & drSTR(rowx, 5)) Else arrSEQ.Add("@" & drSTR(rowx, 5))
-                    Case 4 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(부 & p총수량 & p총중량 & drSTR(rowx, 5)) Else arrSEQ.Add("@" & drSTR(rowx, 5))
-                    Case 5 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(고 & p총수량 & p총중량 & drSTR(rowx, 5)) Else arrSEQ.Add("@" & drSTR(rowx, 5))
-                    Case Else : arrSEQ.Add(drSTR(rowx, 5))
+                    Case 1 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(p총수량 & p총중량 & drSTR(arrDATA.Count - 1, 5)) Else arrSEQ.Add("@" & drSTR(arrDATA.Count - 1, 5))
+                    Case 2 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(상품명 & drSTR(arrDATA.Count - 1, 5)) Else arrSEQ.Add("@" & drSTR(arrDATA.Count - 1, 5))
+                    Case 3 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(주 & p총수량 & p총중량 & drSTR(arrDATA.Count - 1, 5)) Else arrSEQ.Add("@" & drSTR(arrDATA.Count - 1, 5))
+                    Case 4 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(부 & p총수량 & p총중량 & drSTR(arrDATA.Count - 1, 5)) Else arrSEQ.Add("@" & drSTR(arrDATA.Count - 1, 5))
+                    Case 5 : If ENu > 0 And Array.IndexOf(x특수목적품목코드, ENu) = -1 Then arrSEQ.Add(고 & p총수량 & p총중량 & drSTR(arrDATA.Count - 1, 5)) Else arrSEQ.Add("@" & drSTR(arrDATA.Count - 1, 5))
+                    Case Else : arrSEQ.Add(drSTR(arrDATA.Count - 1, 5))
                 End Select
             End If
         Next rowx
