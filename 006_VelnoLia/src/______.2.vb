@@ -192,6 +192,7 @@ Partial Public Class Desk서비스메신저
         Try
             db.Fill(ds)
         Catch ex As Exception
+            MsgBox(ex.Message)
             Exit Sub
         End Try
 
@@ -276,23 +277,30 @@ Partial Public Class Desk서비스메신저
                 Dim sr As System.IO.StreamReader
                 tbFile = New System.IO.FileStream(strBookPath, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
                 sr = New System.IO.StreamReader(tbFile)
-                ' ReDim takes the upper bound, so Length - 1 gives an array exactly as long as the
-                ' file.
-                ReDim blobBinaryData(tbFile.Length - 1)
-                tbFile.Read(blobBinaryData, 0, tbFile.Length)
+                Try
+                    ' ReDim takes the upper bound, so Length - 1 gives an array exactly as long as the
+                    ' file.
+                    ReDim blobBinaryData(tbFile.Length - 1)
+                    tbFile.Read(blobBinaryData, 0, tbFile.Length)
+                Finally
+                    sr.Close()
+                End Try
 
                 ' Insert the blob binary data
                 Dim cn As OleDb.OleDbConnection
                 cn = New OleDb.OleDbConnection(config.HostConnStr)
-                cn.Open()
-                Dim sql As String
-                sql = "UPDATE 서비스DB SET 질문첨부파일=@blob WHERE 고객번호=" & hql
-                Dim cmd As New OleDb.OleDbCommand(sql, cn)
-                ' The binary parameter is sized to the file length so the whole byte array is
-                ' sent.
-                cmd.Parameters.Add("@blob", OleDb.OleDbType.Binary, tbFile.Length).Value = blobBinaryData
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cn.Open()
+                    Dim sql As String
+                    sql = "UPDATE 서비스DB SET 질문첨부파일=@blob WHERE 고객번호=" & hql
+                    Dim cmd As New OleDb.OleDbCommand(sql, cn)
+                    ' The binary parameter is sized to the file length so the whole byte array is
+                    ' sent.
+                    cmd.Parameters.Add("@blob", OleDb.OleDbType.Binary, blobBinaryData.Length).Value = blobBinaryData
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
 
             Catch ex As Exception
 
@@ -327,12 +335,12 @@ Partial Public Class Desk서비스메신저
             Dim sql As String
             sql = "SELECT 질문첨부파일 FROM 서비스DB WHERE 고객번호=" & hql
             Dim cmd As New OleDb.OleDbCommand(sql, cn)
-            Dim JOUN_FILE() As Byte = cmd.ExecuteScalar
+            Dim JOUN_FILE() As Byte = TryCast(cmd.ExecuteScalar, Byte())
             cn.Close()
 
             Dim Image As System.Drawing.Image = Nothing
 
-            ' No matching row gives Nothing; Exit Try skips straight to re-enabling the label.
+            ' No matching row or an empty column gives Nothing; Exit Try skips straight to re-enabling the label.
             If JOUN_FILE Is Nothing Then
                 MsgBox("첨부파일없음")
                 Exit Try
@@ -437,6 +445,10 @@ Partial Public Class Desk서비스메신저
             Catch ex As Exception
                 b = False
             End Try
+
+            If b = False Then
+                MsgBox("예외상황 발생", MsgBoxStyle.Critical, "쇼핑몰상호 업데이트오류")
+            End If
 
             ' Reloads the input area after the update attempt, whether or not it succeeded.
             F입력내용세팅()
