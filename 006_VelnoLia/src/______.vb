@@ -116,9 +116,9 @@ Partial Public Class Desk서비스메신저
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "등급 갱신")
         Finally
-            ' Runs on every path, including when no row matched or an exception was swallowed.
+            ' Runs on every path, including when no row matched or an exception was reported.
             CON.Close()
         End Try
 
