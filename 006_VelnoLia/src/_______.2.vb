@@ -55,6 +55,9 @@ Public Class 회사선택_추가
                 da.Update(tbl)
                 isSaved = True
                 MsgBox(StringTable.Decrypt(3977842))
+            Else
+                MsgBox("이미 등록된 사업자입니다.")
+                Exit Sub
             End If
         Else 'update
 
