@@ -184,7 +184,7 @@ Jump1:
                     If vFujaeJeong Then
                         sreturn_price = True
                         ret_ea = .Item("ret_ea")
-                        If config.cfgFJUN_GUM = 4 And fwork_siri_gagong = 0 Or fwork_siri_gagong = 2 AndAlso .Item("MAIN_EA") <> 0 Then
+                        If (config.cfgFJUN_GUM = 4 And fwork_siri_gagong = 0 Or fwork_siri_gagong = 2) AndAlso .Item("MAIN_EA") <> 0 Then
                             ret_price = (.Item("무7") + .Item("무8")) / .Item("MAIN_EA")
                             ret_vat = 0
                         Else
@@ -235,7 +235,7 @@ Jump1:
                         FpS.Cells(ssrow, 컬럼정보.POS("출고단가", True, True)).Text = TRA(.Item("무11"), config.xxPICEA, "0.00", -1, -1)
                         FpS.Cells(ssrow, 컬럼정보.POS("출고금액", True, True)).Text = TRG(.Item("무12"), config.xxPICGUM)
 
-                        If config.cfgFJUN_GUM = 4 And fwork_siri_gagong = 0 Or fwork_siri_gagong = 2 AndAlso .Item("MAIN_EA") <> 0 Then
+                        If (config.cfgFJUN_GUM = 4 And fwork_siri_gagong = 0 Or fwork_siri_gagong = 2) AndAlso .Item("MAIN_EA") <> 0 Then
                             ret_price = (.Item("무7") + .Item("무8")) / .Item("MAIN_EA")
                             FpS.Cells(ssrow, 컬럼정보.POS("단가", True, True)).Text = TRA(ret_price, config.xxPICPR, "0.00", -1, -1)
                             FpS.Cells(ssrow, 컬럼정보.POS("금액", True, True)).Text = TRG(0, config.xxPICGUM)
@@ -250,7 +250,7 @@ Jump1:
                             If row_selected_no = -1 AndAlso .Item("무25") = CUST Then row_selected_no = ssrow
                         End If
                     End If
-                    If config.cfgFJUN_GUM = 4 And fwork_siri_gagong = 0 Or fwork_siri_gagong = 2 AndAlso .Item("무7") <> 0 Then
+                    If (config.cfgFJUN_GUM = 4 And fwork_siri_gagong = 0 Or fwork_siri_gagong = 2) AndAlso .Item("MAIN_EA") <> 0 Then
                         ret_price = (.Item("무7") + .Item("무8")) / (.Item("MAIN_EA"))
                     End If
                     If (vFujaeJeong AndAlso _
@@ -410,7 +410,7 @@ Jump1:
                                 vITEM = ItemReadFast(tmp_PubDbCom, "Ikmitem", ITEMCODE, False, False)
 
                                 ret_price = F출고JS변환값(vITEM, itmp)
-                                out_str = "(단가" & Chr(73 + itmp - 12 + 1)
+                                out_str = "(단가" & Chr(73 + itmp - 12 + 1) & ")"
                             Case Else
                                 ret_price = ItemReadFast(tmp_PubDbCom, "IK99", ITEMCODE, False, False)
                                 out_str = "(적정단가)"
