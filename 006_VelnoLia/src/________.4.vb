@@ -26,6 +26,7 @@ Public Class 진행그래프테스트
         ' Lets Calculate, which runs on the worker thread, set the cursor, the label and
         ' PBar1.Maximum directly.
         Control.CheckForIllegalCrossThreadCalls = False
+        Me.bStart = True
     End Sub
 
 
