@@ -251,12 +251,15 @@ Public Class 대용라벨_제품카드
     ''' hidden on this path.
     ''' </summary>
     Private Sub bt메일_Click(sender As System.Object, e As System.EventArgs) Handles bt메일.Click
-        ' Keeps the texts of (8,4), (10,2) and (16,2), which the blanking below would otherwise
-        ' lose.
+        ' Keeps the texts of (8,4), (10,2), (10,3) and (16,2) to (16,4), which the blanking below
+        ' would otherwise lose.
         Dim 비고 As New ArrayList
         비고.Add(myFps.Cells(8, 4).Text)
         비고.Add(myFps.Cells(10, 2).Text)
         비고.Add(myFps.Cells(16, 2).Text)
+        비고.Add(myFps.Cells(10, 3).Text)
+        비고.Add(myFps.Cells(16, 3).Text)
+        비고.Add(myFps.Cells(16, 4).Text)
 
         If Not ck작업지시서.Checked Then
             myFps.Cells(5, 5, myFps.RowCount - 1, myFps.ColumnCount - 1).Text = ""
@@ -275,6 +278,9 @@ Public Class 대용라벨_제품카드
             myFps.Cells(10, 0).Text = "세  액   표"
             myFps.Cells(10, 2).Text = 비고(1)
             myFps.Cells(16, 2).Text = 비고(2)
+            myFps.Cells(10, 3).Text = 비고(3)
+            myFps.Cells(16, 3).Text = 비고(4)
+            myFps.Cells(16, 4).Text = 비고(5)
             자료보여주기()
         End If
     End Sub
@@ -290,6 +296,9 @@ Public Class 대용라벨_제품카드
         비고.Add(myFps.Cells(8, 4).Text)
         비고.Add(myFps.Cells(10, 2).Text)
         비고.Add(myFps.Cells(16, 2).Text)
+        비고.Add(myFps.Cells(10, 3).Text)
+        비고.Add(myFps.Cells(16, 3).Text)
+        비고.Add(myFps.Cells(16, 4).Text)
 
         If Not ck작업지시서.Checked Then
             myFps.Cells(5, 5, myFps.RowCount - 1, myFps.ColumnCount - 1).Text = ""
@@ -313,6 +322,9 @@ Public Class 대용라벨_제품카드
             myFps.Cells(10, 0).Text = "세  액   표"
             myFps.Cells(10, 2).Text = 비고(1)
             myFps.Cells(16, 2).Text = 비고(2)
+            myFps.Cells(10, 3).Text = 비고(3)
+            myFps.Cells(16, 3).Text = 비고(4)
+            myFps.Cells(16, 4).Text = 비고(5)
             자료보여주기()
         End If
     End Sub
@@ -755,7 +767,7 @@ Public Class 대용라벨_제품카드
 
         '=== spr2 클리어 ===================================
 
-        myFps.Cells(5, 5, 22, myFps.ColumnCount - 1).Text = ""
+        myFps.Cells(5, 5, 24, myFps.ColumnCount - 1).Text = ""
 
         Dim scmd2 As OleDb.OleDbCommand
         Dim reader As OleDb.OleDbDataReader
@@ -867,6 +879,12 @@ Public Class 대용라벨_제품카드
 
             While reader.Read
                 j = j + 1
+                ' Mode 3 shows 출고가C with the unit option, while mode 2 shows 띠감가격 without it.
+                If cb용도.SelectedIndex + 1 = 3 Then
+                    금액표 = TRA(reader("출고가C"), "단위있음", "", -1, -1).Trim
+                Else
+                    금액표 = TRA(reader("띠감가격"), "단위없음", "", -1, -1).Trim
+                End If
                 ' j keeps counting from zero across all years, so every year shares the 18-row
                 ' card limit.
                 If j <= 18 Then
@@ -874,12 +892,6 @@ Public Class 대용라벨_제품카드
                     myFps.Cells(jj, 6).Text = MainUt.KSTR2(reader("부재갯수"), 0)
                     myFps.Cells(jj, 7).Text = TRA(reader("출고가A"), "단위있음", "", -1, -1).Trim
 
-                    ' Mode 3 shows 출고가C with the unit option, while mode 2 shows 띠감가격 without it.
-                    If cb용도.SelectedIndex + 1 = 3 Then
-                        금액표 = TRA(reader("출고가C"), "단위있음", "", -1, -1).Trim
-                    Else
-                        금액표 = TRA(reader("띠감가격"), "단위없음", "", -1, -1).Trim
-                    End If
                     myFps.Cells(jj, 8).Text = 금액표
                     ' Column 9 gets the PANVAT result of the two thickness fields, formatted by
                     ' util.TRG.
@@ -944,7 +956,7 @@ s_exit:
 
         p비고3 = ASPACE(" ", 40)
 
-        p비고3 = p비고3 & ASPACE(myFps.Cells(8, 1).Text, 40)
+        p비고3 = p비고3 & ASPACE(myFps.Cells(8, 0).Text, 40)
         p비고3 = p비고3 & ASPACE(myFps.Cells(8, 3).Text, 40)
 
         For i = 1 To 4
