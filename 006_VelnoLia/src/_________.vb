@@ -218,7 +218,7 @@ Partial Public Class Desk통화관리창
             jhc = drLEFT(L(1), 3)
             jhd = nLiner
             jhf = Array.IndexOf(jfz, jhc)
-            jhb = jfw(jhf)
+            jhb = If(jhf > -1, jfw(jhf), "")
 
 
             ' Membership in jgk or jgl decides the label and which one of the three flags jgs, jgt
