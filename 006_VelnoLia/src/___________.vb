@@ -58,7 +58,7 @@ Public Class 기초정보등록_회사선택
             For IDX = 0 To dt1.DefaultView.Count - 1
                 With dt1.DefaultView.Item(IDX)
                     temp사업자번호 = util.NullToStr(.Item("사업자번호"))
-                    If temp사업자번호 = 0 Then
+                    If Val(temp사업자번호) = 0 Then
                         fp1_sheet1.Cells(IDX, 1).Value = ""
                     Else
                         fp1_sheet1.Cells(IDX, 1).Value = util.SUBS(temp사업자번호, 0, 3) & "-" & util.SUBS(temp사업자번호, 4, 2) & "-" & util.SUBS(temp사업자번호, 6, 5)
@@ -97,6 +97,7 @@ Public Class 기초정보등록_회사선택
                 isAddSearching = False
             End If
         End If
+        isAddSearching = False
     End Sub
 
     Private Sub btn확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn확인.Click
@@ -137,6 +138,7 @@ Public Class 기초정보등록_회사선택
         Dim get_row As Integer
 
         get_row = fp1.ActiveSheet.ActiveRowIndex
+        If fp1.ActiveSheet.RowCount = 0 Then Exit Sub
 
         Dim new_form As New 회사선택_추가
         new_form.is수정추가 = "수정"
