@@ -157,16 +157,19 @@ Partial Class Desk전자충전관리
         명령.Parameters.Add("과세구분", OleDbType.Integer)
         명령.Parameters.Add("구입처", OleDbType.Integer)
         명령.Parameters.Add("상품", OleDbType.Integer)
-        명령.Parameters.Add("비고", OleDbType.VarChar, 255)
-        명령.Parameters.Add("단가", OleDbType.Decimal)
+        명령.Parameters.Add("수량단위", OleDbType.VarChar, 255)
         명령.Parameters.Add("수량", OleDbType.Decimal)
+        명령.Parameters.Add("단가", OleDbType.Decimal)
         명령.Parameters.Add("공급가", OleDbType.Decimal)
         명령.Parameters.Add("VAT", OleDbType.Decimal)
         명령.Parameters.Add("운임", OleDbType.Integer)
         명령.Parameters.Add("비과세", OleDbType.Integer)
-        명령.Parameters.Add("매입단가", OleDbType.Decimal)
-        명령.Parameters.Add("수량단위", OleDbType.VarChar, 255)
+        For 위치 = 1 To 15
+            명령.Parameters.Add("수금" & 위치, OleDbType.Decimal).Value = 0
+        Next
         명령.Parameters.Add("결제구분", OleDbType.Integer)
+        명령.Parameters.Add("비고", OleDbType.VarChar, 255)
+        명령.Parameters.Add("매입단가", OleDbType.Decimal)
 
         명령.Parameters("판매처").Value = 신규번호
         명령.Parameters("연계거래처").Value = 0
