@@ -8,8 +8,7 @@ Partial Public Class CWeather직원업로드용
     ''' </summary>
     Function WriteXML서버(ByVal HostConn As System.Data.OleDb.OleDbConnection, ByVal CODE As String, ByVal strXML As String, ByVal is업데이트실시 As Boolean) As Boolean
         Try
-            Dim HostComm As System.Data.OleDb.OleDbCommand
-            HostComm = HostConn.CreateCommand
+            Using HostComm As System.Data.OleDb.OleDbCommand = HostConn.CreateCommand
             HostComm.CommandType = CommandType.Text
             ' 일단 받은 데이터가 있으면.. 업데이트한다
             If is업데이트실시 Then
@@ -41,6 +40,7 @@ Partial Public Class CWeather직원업로드용
                 HostComm.Parameters.AddWithValue("@갱신일시", Format(Now(), "yyyy-MM-dd HH:mm:ss"))
                 HostComm.ExecuteNonQuery()
             End If
+            End Using
 
         Catch ex As Exception
             ' The message joins the code and the exception text; the third argument is False here.
