@@ -35,7 +35,7 @@ Module _error_report
             End If
 
         Catch ex As Exception
-            objPD.write(defaults)
+            If objPD IsNot Nothing Then objPD.write(defaults)
             Print_A4 = False
         Finally
             objPD = Nothing
