@@ -50,7 +50,7 @@ Partial Public Class BUGA
             ' The date bounds are concatenated straight into the SQL text. TOTAL_E is summed by
             ' the database from d11 through d51. The config.x전자계산서무효SQL text is appended after the
             ' date filter.
-            sqlstr = "SELECT KBL_전자계산서M.iorder,writedate," & _
+            sqlstr = "SELECT M.iorder,writedate," & _
                 "customernum," & _
                 "customername," & _
                 "d11,d21,d31,d41,d51," & _
@@ -59,8 +59,8 @@ Partial Public Class BUGA
                 "d13,d23,d33,d43,d53," & _
                 "d14,d24,d34,d44,d54," & _
                 "d15,d25,d35,d45,d55," & _
-                "d16,d26,d36,d46,d56," & _
-                " FROM KBL_전자계산서M INNER JOIN KBL_전자계산서D ON (KBL_전자계산서M.iorder=KBL_전자계산서D.iorder) " & _
+                "d16,d26,d36,d46,d56" & _
+                " FROM KBL_전자계산서M M INNER JOIN KBL_전자계산서D ON (M.iorder=KBL_전자계산서D.iorder) " & _
                 " where M.sendyn='Y' and M.num1='S' " & _
                 " AND M.swrite BETWEEN '" & YEAR4(bec) & "' AND '" & YEAR4(bed) & "' " & _
                 config.x전자계산서무효SQL & " "
