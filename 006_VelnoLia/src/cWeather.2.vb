@@ -37,7 +37,7 @@ Partial Public Class CWeather직원업로드용
             documentXML.LoadXml(xmlstring)
             Dim result As String = documentXML.SelectSingleNode("response").SelectSingleNode("header").SelectSingleNode("resultCode").InnerText
             Dim bodyXml As String = documentXML.SelectSingleNode("response").SelectSingleNode("body").OuterXml
-            If util.drAT("00", result, False) > 0 Then
+            If util.drAT("00", result, False) = 0 Then
                 cwh = "[" & c지역 & "] 지역의 날씨정보가 제공되지 않았습니다. - 서비스 제공 측의 문제입니다."
                 Return False
             End If
