@@ -723,7 +723,7 @@ Partial Public Class CHOGE
                             End If
 
 
-                        Case 5, 35
+                        Case 5, 21, 35
                             If mcode = acc Then
                                 If isCHA(acc) Then
                                     bve -= sdamt
@@ -742,13 +742,13 @@ Partial Public Class CHOGE
                                     FCEACC(1, bdate, gubn, amt, dcamt, sdamt * -1, docnum)
                                 End If
                             End If
-                        Case 11, 21
+                        Case 11
                             If mcode = acc Then
                                 If isCHA(acc) Then
-                                    bve -= sdamt
+                                    bve -= sdamt + iamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 Else
-                                    bve += sdamt
+                                    bve += sdamt + iamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 End If
                             ElseIf mcode = 16 And acc >= 1 And acc <= 9 Then  '외상매출금
