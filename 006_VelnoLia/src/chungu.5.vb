@@ -115,7 +115,7 @@ Partial Public Class CHUNGU
 
             ' The oldest month is not bucketed from the rows below; its figure comes from a
             ' separate CUSTJAN_DATE call.
-            mea1월_sum = CUSTJAN_DATE(OleDbConnection1, ENDDAY(f1월_COIL & "년12월"), -1, mCust, 0, 0, False)
+            mea1월_sum = CUSTJAN_DATE(OleDbConnection1, ENDDAY(f1월_COIL.Replace("년", "-") & "-01"), -1, mCust, 0, 0, False)
 
             ' The data is split into one table per year, so every year from f2월_COIL's year to the
             ' current year is queried; with the month-3 example this means two tables.
@@ -130,8 +130,8 @@ Partial Public Class CHUNGU
                 zzSql = "SELECT DATE, GEA, GUM " & _
                     "FROM MEMBER_호수별" & cYY(i) & " " & _
                     "WHERE CUST_호수 = " & mCust & " " & _
-                    "AND DATE BETWEEN " & f2월_COIL & "01 " & _
-                    "AND " & f_coil & "31 ORDER BY DATE"
+                    "AND DATE BETWEEN '" & f2월_COIL & "01' " & _
+                    "AND '" & f_coil & "31' ORDER BY DATE"
 
                 OleDbDataAdapter1 = New OleDbDataAdapter(zzSql, OleDbConnection1)
                 Try
@@ -189,12 +189,12 @@ Partial Public Class CHUNGU
                 r = .RowCount - 1
                 .Rows(r).BackColor = Color.LightGray
                 .Rows(r).HorizontalAlignment = CellHorizontalAlignment.Center
-                .Cells(r, 0).Text = f1월_COIL & "년06월"
-                .Cells(r, 1).Text = f2월_COIL & "년05월"
-                .Cells(r, 2).Text = f3월_COIL & "년04월"
-                .Cells(r, 3).Text = f4월_COIL & "년03월"
-                .Cells(r, 4).Text = f5월_COIL & "년01월"
-                .Cells(r, 5).Text = f_coil & "년00월"
+                .Cells(r, 0).Text = f1월_COIL & "월"
+                .Cells(r, 1).Text = f2월_COIL & "월"
+                .Cells(r, 2).Text = f3월_COIL & "월"
+                .Cells(r, 3).Text = f4월_COIL & "월"
+                .Cells(r, 4).Text = f5월_COIL & "월"
+                .Cells(r, 5).Text = f_coil & "월"
                 .Cells(r, 6).Text = "계"
 
 
