@@ -4,7 +4,7 @@ Partial Public Class Cilutil
     Public Sub ctm주문내역()
         Dim mJuN As String = oTio.tb주문번호.Text.Trim()   '주문번호 
         If mJuN = "" Then util.SIGN("주문번호 가 미입력되었습니다", 2, "", True, False, True) : oTio.tb주문번호.Focus() : Exit Sub
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
         Dim mInQty As Decimal
         Dim mInPri, mInGum As Decimal
         Dim nRow, MEA As Integer
@@ -18,9 +18,10 @@ Partial Public Class Cilutil
             cCust = "  and a.CH"
         End If
 
-        cSSQL = "SELECT * FROM T31CHUMD a, T11BOMPP b WHERE a.JAYANG = 0 AND a.CJNO = b.p납품처코드" & cCust & " = ?" & " AND a.CJYY = ?" & " ORDER BY a.CJNO, b.BOMSEQ"
+        cSSQL = "SELECT * FROM T31CHUMD a, T11BOMPP b WHERE a.JAYANG > 0 AND a.CJNO = b.p납품처코드" & cCust & " = ?" & " AND a.CJYY = ?" & " ORDER BY a.CJNO, b.BOMSEQ"
 
         Dim cn As New OleDbConnection(config.ConnStr)
+        Try
         cn.Open()
         Dim cm As OleDbCommand = cn.CreateCommand()
         cm.CommandText = cSSQL
@@ -31,8 +32,8 @@ Partial Public Class Cilutil
             If rs("JAYANG") > 0 Then
                 oTio.Row증가(1, True)
                 nRow = oTio.EmptyRow()
-                mInPri = rs("JAYANG")
-                mInQty = rs("INPRI")
+                mInPri = rs("INPRI")
+                mInQty = rs("JAYANG")
                 mInGum = mInPri * mInQty
 
                 oTio.fpS.Cells(nRow, oTio.f.pos("품목코드", True, True)).Text = CStr(ItemUT.ItemRead("cpcode", MEA, False, False))
@@ -77,8 +78,10 @@ Partial Public Class Cilutil
                 oTio.Lock쉬트(nRow, nRow, -1)
             End If
         Loop
-        rs.Close()
-        cn.Close()
+        Finally
+            If rs IsNot Nothing Then rs.Close()
+            cn.Close()
+        End Try
         oTio.SCR_SUM전체재계산()
         oTio.SumDisp(False)
         oTio.GoEmptyRow(-1)
