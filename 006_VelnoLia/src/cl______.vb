@@ -124,6 +124,8 @@ Public Class cl제품카드인쇄
             If is이메일 = True Then
                 Bit.Save("c:\patient\" & Util.STRZERO(config.Page, 3) & ".png", System.Drawing.Imaging.ImageFormat.Png)
             End If
+            gr.Dispose()
+            Bit.Dispose()
         End If
 
         ' Printing stops at whichever of TotalPage or PageEnd is reached first, for example after
