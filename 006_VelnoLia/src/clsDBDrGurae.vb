@@ -148,6 +148,7 @@ Public Class clsDbDrGurae : Inherits clsDb
                     ' holds the same SET list and WHERE as the Access text.
                     Dim cmd As New SqlClient.SqlCommand(GetUpdateStoredVersion, SqlConn)
                     UpDateCommand(data, cmd)
+                    cmd.CommandText = PositionalToNamed(cmd.CommandText, cmd)
                     cmd.ExecuteNonQuery()
                     Result = True
                 Else
@@ -235,16 +236,16 @@ Public Class clsDbDrGurae : Inherits clsDb
             Case clsSetInfo.eHowSearchGurae.FindTel
                 ' Three ORed LIKE terms, so the text may appear anywhere in any of the three
                 ' phone-related columns.
-                subString.Append(" a.RefDrTel like '%" & a & "%'" & _
+                subString.Append(" (a.RefDrTel like '%" & a & "%'" & _
                                 " or a.RefDrHpNo like '%" & a & "%'" & _
-                                " or a.¿øÀåÀüÈ­README like '%" & a & "%'")
+                                " or a.¿øÀåÀüÈ­README like '%" & a & "%')")
 
             Case clsSetInfo.eHowSearchGurae.FindTel2
 
-                subString.Append(" a.RefDrTel2 like '%" & a & "%'" & _
+                subString.Append(" (a.RefDrTel2 like '%" & a & "%'" & _
                                      " or a.RefDrHpNo2 like '%" & a & "%'" & _
                                      " or a.¿øÀå¿¬¶óó³â²ûÁ¤Áø²¿½Ã v like '%" & a & "%'" & _
-                                     " or a.«æ«ê«û«¢¶Ê«ê«÷«Ä README like '%" & a & "%'")
+                                     " or a.«æ«ê«û«¢¶Ê«ê«÷«Ä README like '%" & a & "%')")
             Case clsSetInfo.eHowSearchGurae.FindNotOrgTag
                 subString.Append(" ¿øÀå¸DateType²ûÀç¶óÀ½ like '%" & a & "%'")
             ' Any other mode is treated as a PkFile lookup. IsNumeric("") is False, so an
@@ -391,6 +392,22 @@ Public Class clsDbDrGurae : Inherits clsDb
     End Function
 
     ''' <summary>
+    ''' SqlClient binds by name, so each ? in text is replaced, in order, by the name of the
+    ''' parameter at the same position, and that parameter is renamed to @p0, @p1 and so on.
+    ''' </summary>
+    Private Function PositionalToNamed(ByVal text As String, ByVal cmd As SqlClient.SqlCommand) As String
+        Dim parts() As String = text.Split("?"c)
+        Dim sb As New StringBuilder(text.Length + 200)
+        sb.Append(parts(0))
+        For i As Integer = 1 To parts.Length - 1
+            cmd.Parameters(i - 1).ParameterName = "@p" & CStr(i - 1)
+            sb.Append(cmd.Parameters(i - 1).ParameterName)
+            sb.Append(parts(i))
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>
     ''' Appends the UPDATE text to the caller's builder and returns that same builder. Update
     ''' calls ToString on it, so b should arrive empty.
     ''' </summary>
@@ -448,12 +465,12 @@ Public Class clsDbDrGurae : Inherits clsDb
     ''' </summary>
     Private Sub UpDateCommand(ByVal a As Collection, ByVal b As OleDb.OleDbCommand)
         b.Parameters.Clear()
+        b.Parameters.AddWithValue("@Maeip", CStr(a("maeip") & ""))
         ' Passed as stored, without string conversion, so a DBNull or numeric value keeps its
         ' type here.
         b.Parameters.AddWithValue("@Maechulcode", a("maechulcode"))
         ' Appending "" turns Nothing or DBNull into an empty string, so these columns receive
         ' "" rather than a null value.
-        b.Parameters.AddWithValue("@Maeip", CStr(a("maeip") & ""))
         b.Parameters.AddWithValue("@guraecode", CStr(a("guraecode") & ""))
         b.Parameters.AddWithValue("@guraename", CStr(a("guraename") & ""))
         b.Parameters.AddWithValue("@guraeDrTel", CStr(a("guraeDrTel") & ""))
@@ -501,8 +518,8 @@ Public Class clsDbDrGurae : Inherits clsDb
     ''' </summary>
     Private Sub UpDateCommand(ByVal a As Collection, ByVal b As SqlClient.SqlCommand)
         b.Parameters.Clear()
-        b.Parameters.AddWithValue("@Maechulcode", a("maechulcode"))
         b.Parameters.AddWithValue("@Maeip", a("maeip"))
+        b.Parameters.AddWithValue("@Maechulcode", a("maechulcode"))
         b.Parameters.AddWithValue("@guraecode", a("guraecode"))
         b.Parameters.AddWithValue("@guraename", a("guraename"))
         b.Parameters.AddWithValue("@guraeDrTel", a("guraeDrTel"))
