@@ -178,7 +178,7 @@ Public Class clsIL_List_DrPrt
 
                 rNew("Std") = vSum
                 rNew("Sort") = r("Sort")
-                rNew("totalSum") = (CDec(r("SodeL") + r("SodeR")).ToString("#,###")) & "원"
+                rNew("totalSum") = (CDec(r("SodeL") + r("SodeR")).ToString("#,##0")) & "원"
 
                 If (rNew("totalSum") = "0원") Or (rNew("totalSum") = "***원") Then
                     vSumm = CDec(r("SodeL") + r("SodeR"))
@@ -214,7 +214,7 @@ Public Class clsIL_List_DrPrt
                 ' amounts are added to vSumm and the total text is replaced.
                 If ((rNew("totalSum") = "0원") And (r("idr") = clsDr.eKindOfJunpo.외상매출)) Or ((rNew("totalSum") = "0원") And (r("idr") = clsDr.eKindOfJunpo.현금매출)) Then
                     vSumm += r("SodeL") + r("SodeR")
-                    rNew("totalSum") = vSumm.ToString("#,###") & "원"
+                    rNew("totalSum") = vSumm.ToString("#,##0") & "원"
                 End If
             End If
         Next
