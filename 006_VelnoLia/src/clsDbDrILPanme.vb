@@ -61,9 +61,9 @@ Public Class clsDbDrILPanme
     ''' </summary>
     Private m_AddVat As Boolean = False
     ''' <summary>
-    ''' Running totals filled by Compute_TotalAmount: taxable supply, tax-free supply and VAT. They
-    ''' start at zero with the instance and are only added to, so on one instance they cover every
-    ''' row SavePanmeData has passed through.
+    ''' Running totals filled by Compute_TotalAmount: taxable supply, tax-free supply and VAT.
+    ''' SavePanmeData sets them to zero before adding its rows, so they cover only the sale being
+    ''' saved.
     ''' </summary>
     Private m_TotalGonggaOnlyVat As Decimal = 0
     Private m_TotalGonggaOnlyNovat As Decimal = 0
@@ -358,6 +358,9 @@ Public Class clsDbDrILPanme
             mCmd.ExecuteNonQuery()
         Catch e As Exception
             Return False
+        Finally
+            mCmd.Dispose()
+            myConn.Close()
         End Try
         Return True
     End Function
@@ -391,6 +394,9 @@ Public Class clsDbDrILPanme
             mCmd.ExecuteNonQuery()
         Catch e As Exception
             Return False
+        Finally
+            mCmd.Dispose()
+            myConn.Close()
         End Try
         Return True
     End Function
@@ -407,6 +413,9 @@ Public Class clsDbDrILPanme
         Dim Yong As String = "판매"
         Dim 입금합 As Decimal
         Dim 대입합 As Decimal
+        m_TotalGonggaOnlyVat = 0
+        m_TotalGonggaOnlyNovat = 0
+        m_TotalVat = 0
         If Not is신용승인 Then
             dNO = F_New()
             For idx As Integer = 0 To mILDt.Rows.Count - 1
@@ -442,23 +451,28 @@ Public Class clsDbDrILPanme
 
         Dim myConn As New OleDb.OleDbConnection(config.ConnStr)
         myConn.Open()
-        m_판매처코드 = config.xPos판매처("판매처코드")
-        ' Commission needs a logged-in staff code. The staff member's 포인트사용 setting is read once
-        ' and reaches 니동계산 as both 포인트구분 and, through mNidong, Get포인트. These reads run before the
-        ' transaction begins.
-        If asagoPanme4 And sawon > 0 Then
+        Try
+            m_판매처코드 = config.xPos판매처("판매처코드")
+            ' Commission needs a logged-in staff code. The staff member's 포인트사용 setting is read once
+            ' and reaches 니동계산 as both 포인트구분 and, through mNidong, Get포인트. These reads run before the
+            ' transaction begins.
+            If asagoPanme4 And sawon > 0 Then
 
-            Dim cfg포인트 As Integer = DBUtil.SaReadFast(myConn, "포인트사용", sawon, True)
-            mNidong = cfg포인트
-            For row As Integer = 0 To mILDt.Rows.Count - 1
-                Dim itemNo As Integer = mILDt.Rows(row)("itemCode")
-                Dim 출고단가 As Decimal = mILDt.Rows(row)("출고단가")
-                Dim 출고수량 As Decimal = mILDt.Rows(row)("출고수량")
-                If itemNo > 0 Then
-                    mVatArr(row) = 니동계산(myConn, asagoPanme4, cfgFWORK, cfg포인트, mNidong, 출고단가, 출고수량, sawon, itemNo)
-                End If
-            Next
-        End If
+                Dim cfg포인트 As Integer = DBUtil.SaReadFast(myConn, "포인트사용", sawon, True)
+                mNidong = cfg포인트
+                For row As Integer = 0 To mILDt.Rows.Count - 1
+                    Dim itemNo As Integer = mILDt.Rows(row)("itemCode")
+                    Dim 출고단가 As Decimal = mILDt.Rows(row)("출고단가")
+                    Dim 출고수량 As Decimal = mILDt.Rows(row)("출고수량")
+                    If itemNo > 0 Then
+                        mVatArr(row) = 니동계산(myConn, asagoPanme4, cfgFWORK, cfg포인트, mNidong, 출고단가, 출고수량, sawon, itemNo)
+                    End If
+                Next
+            End If
+        Catch
+            myConn.Close()
+            Throw
+        End Try
 
         Dim myCmd As New OleDb.OleDbCommand
         Dim myTrans As OleDb.OleDbTransaction = Nothing
@@ -590,8 +604,8 @@ Public Class clsDbDrILPanme
                         ' Reuses the parameters just bound for this row and overwrites only some
                         ' of them. The line number becomes one past the row count, the item
                         ' becomes 91, 단가 becomes 1, and the two payment amounts and the VAT become
-                        ' 0, with the point total as the supply amount. Every other value comes
-                        ' from the qualifying row.
+                        ' 0, with the point total as the supply amount. Every other value, apart
+                        ' from the memo's commission set to 0, comes from the qualifying row.
                         myCmd.Parameters("@dNo").Value = mILDt.Rows.Count + 1
                         myCmd.Parameters("@품목코드").Value = 91
                         myCmd.Parameters("@단가").Value = 1
@@ -601,7 +615,7 @@ Public Class clsDbDrILPanme
                         myCmd.Parameters("@출고공급가액").Value = 포인트단가
 
                         iMemo.사원수수료 = 0
-                        mILDt.Rows(Idx)("비    고") = iMemo.Encoding
+                        myCmd.Parameters("@비고").Value = iMemo.Encoding
 
                         ' In 입금 mode the points row is also forced to kind 3, with no partner and
                         ' an empty summary.
@@ -697,7 +711,7 @@ Public Class clsDbDrILPanme
 
             Return True
         Catch e As Exception
-            myTrans.Rollback()
+            If myTrans IsNot Nothing Then myTrans.Rollback()
             MessageBox.Show(e.Message)
             Return False
         Finally
@@ -856,8 +870,8 @@ Public Class clsDbDrILPanme
     ''' <summary>
     ''' Each placeholder is replaced by plain text substitution across the whole string, so no
     ''' placeholder name may begin with another's full name. Nine names become ?, which
-    ''' parameterWriteCalex must bind in the order they appear. Reading dNO here also writes it into
-    ''' row 0.
+    ''' parameterWriteCalex must bind in the order they appear. The slip number and the staff code
+    ''' both come from the given row.
     ''' </summary>
     Private Function makeCalexCmdText(ByVal gong As Decimal, ByVal vat As Decimal, _
                 ByVal 부가세포함 As Boolean, ByVal dr As DataRow) As String
@@ -866,7 +880,7 @@ Public Class clsDbDrILPanme
         myTextbuilder.Append(makeCalexCmdText())
         myTextbuilder.Replace("@판매일자", "'" & dDate4 & "'")
         myTextbuilder.Replace("@접수번호", "'" & dr("dno").ToString & "'")
-        myTextbuilder.Replace("@영업자ID", dNO.ToString)
+        myTextbuilder.Replace("@영업자ID", "'" & dr("출고담당자").ToString & "'")
         myTextbuilder.Replace("@거래처상호", "'잡'")
         myTextbuilder.Replace("@거래처ID", "''")
         myTextbuilder.Replace("@합산여부", "1")
