@@ -22,10 +22,11 @@ Public Class clsDbDrItem
 
         Dim sbNewCode As New StringBuilder(500)
         Dim sbSearch As New StringBuilder(100)
+        Dim sbMax As New StringBuilder(100)
 
         sbNewCode.Append("insert into Dritem(bigo) values('')" & vbCrLf)
-        sbNewCode.Append("select max(jrnum) from drmast" & vbCrLf)
-        sbNewCode.Append(" where bigo not like '%checked%'" & vbCrLf)
+        sbMax.Append("select max(jrnum) from drmast" & vbCrLf)
+        sbMax.Append(" where bigo not like '%checked%'" & vbCrLf)
 
         sbSearch.Append("SELECT * FROM Dritem where jrnum=@pCode")
 
@@ -38,8 +39,12 @@ Public Class clsDbDrItem
 
                     cmd.ExecuteNonQuery()
 
+                    cmd = New OleDbCommand(sbMax.ToString, MdbConn)
+                    Dim maxCode As Object = cmd.ExecuteScalar()
+
                     cmd = New OleDbCommand(sbSearch.ToString, MdbConn)
                     cmd.CommandType = CommandType.Text
+                    cmd.Parameters.AddWithValue("@pCode", maxCode)
 
                     Dim result As Object
                     result = cmd.ExecuteScalar()
@@ -55,7 +60,11 @@ Public Class clsDbDrItem
                     cmd = New SqlClient.SqlCommand(sbNewCode.ToString, SqlConn)
                     cmd.ExecuteNonQuery()
 
+                    cmd = New SqlClient.SqlCommand(sbMax.ToString, SqlConn)
+                    Dim maxCode As Object = cmd.ExecuteScalar()
+
                     cmd = New SqlClient.SqlCommand(sbSearch.ToString, SqlConn)
+                    cmd.Parameters.AddWithValue("@pCode", maxCode)
 
                     Dim result As Object
 
@@ -224,7 +233,7 @@ Public Class clsDbDrItem
 
         sbWhere = New StringBuilder(100)
         sbSql = New StringBuilder(500)
-        Dim strBigo As String = "" & SearchKey
+        Dim strBigo As String = "" & SearchKey.Replace("'", "''")
         If IsUseSpeicalCode Then
             strSpecial = ""
         Else
@@ -240,17 +249,17 @@ Public Class clsDbDrItem
                 End If
                 sbWhere.Append("" & SearchKey)
             Case clsSetInfo.eHowSearchItem.FindCode2
-                sbWhere.Append("" & SearchKey & "")
+                sbWhere.Append("" & SearchKey.Replace("'", "''") & "")
             Case clsSetInfo.eHowSearchItem.FindCode2Like
-                sbWhere.Append("" & SearchKey & IIf(SetInfo.FindBigoCode, strBigo, "") & "")
+                sbWhere.Append("" & SearchKey.Replace("'", "''") & IIf(SetInfo.FindBigoCode, strBigo, "") & "")
             Case clsSetInfo.eHowSearchItem.FindName
-                sbWhere.Append("" & SearchKey & "")
+                sbWhere.Append("" & SearchKey.Replace("'", "''") & "")
             Case clsSetInfo.eHowSearchItem.FindFree
-                sbWhere.Append("" & SearchKey & "" & SearchKey & "")
+                sbWhere.Append("" & SearchKey.Replace("'", "''") & "" & SearchKey.Replace("'", "''") & "")
             Case clsSetInfo.eHowSearchItem.FindPartCode
                 sbWhere.Append("" & SearchKey)
             Case Else
-                sbWhere.Append("" & SearchKey & "")
+                sbWhere.Append("" & SearchKey.Replace("'", "''") & "")
         End Select
 
         sbSql.Append("")
