@@ -72,19 +72,17 @@ Public Class clsDbDrJunJan
         strSQL = "  select YNBS0" & 3 & ",YNBS0" & 6 & ",YNBS0" & 9 & ",YNBS" & 12 & _
                     ",YNBS" & 28 & " as ITMS,YNBS" & 19 & " as TUYAKI,YNBS" & 29 & " as STUYAKI ," & _
                   GuraeCode & " as GCD, YNBS" & 11 & " as ItemCode,YNBS" & 31 & _
-                  ",YNBS" & 22 & _
-                "    and YNBS29 = " & GuraeCode & " "
+                  ",YNBS" & 22 & " "
 
         ' The incoming result is added to the carried-over amount.
-        CalcJunJan += CDec(FindScalar(strFrom + strSQL + strWhere))
+        CalcJunJan += CDec(FindScalar(strSQL + strFrom + strWhere + "    and YNBS29 = " & GuraeCode & " "))
 
         ' The outgoing side matches the partner on YNBS30, and its result is subtracted.
         strSQL = "  select YNBS0" & 4 & ",YNBS0" & 5 & ",YNBS" & 11 & ",YNBS" & 31 & _
             ",YNBS" & 30 & " as TUYAKI, " & GuraeCode & " as GCD,YNBS" & 12 & _
-            ",YNBS" & 28 & ",YNBS" & 23 & " as STUYAKI" & _
-        " and YNBS30 = " & GuraeCode & " "
+            ",YNBS" & 28 & ",YNBS" & 23 & " as STUYAKI "
 
-        CalcJunJan -= CDec(FindScalar(strFrom + strSQL + strWhere))
+        CalcJunJan -= CDec(FindScalar(strSQL + strFrom + strWhere + " and YNBS30 = " & GuraeCode & " "))
 
     End Function
 End Class
