@@ -6,7 +6,7 @@ Imports System.Text
 ''' Builds SQL queries against MagamZ_New for one employee's records on one date, runs them, and
 ''' exposes the results as read-only properties for the day-closing summary. GetMagamDatas stores
 ''' the date in klw, runs two sum queries whose single-row tables go into klu and klv, then runs six
-''' count queries whose row counts go into integer fields. Every query builder reads klw and
+''' count queries whose single counts go into integer fields. Every query builder reads klw and
 ''' SetInfo.SawonCode at the moment it is called, so the date must be stored before any builder
 ''' runs. The amount and quantity properties read row 0 of klu or klv, so they need a successful
 ''' GetMagamDatas call first or they throw.
@@ -202,27 +202,27 @@ Public Class clsDbDrMagam
         ' For the count queries a failure does not stop the run, and the field is not reset, so it
         ' keeps the value from an earlier call.
         If SelectDataTable(QRY_NoOfSheet) Then
-            klx = DTselect().Rows.Count
+            klx = CInt(DTselect().Rows(0).Item(0))
         End If
 
         If SelectDataTable(QRY_NoGuraeNo) Then
-            kly = DTselect().Rows.Count
+            kly = CInt(DTselect().Rows(0).Item(0))
         End If
 
         If SelectDataTable(QRY_NoOfItem) Then
-            klz = DTselect().Rows.Count
+            klz = CInt(DTselect().Rows(0).Item(0))
         End If
 
         If SelectDataTable(QRY_NoOfCardSheet) Then
-            kma = DTselect().Rows.Count
+            kma = CInt(DTselect().Rows(0).Item(0))
         End If
 
         If SelectDataTable(QRY_NoOfBankItemCount) Then
-            kmb = DTselect().Rows.Count
+            kmb = CInt(DTselect().Rows(0).Item(0))
         End If
 
         If SelectDataTable(QRY_NoOfCashItemCount) Then
-            kmc = DTselect().Rows.Count
+            kmc = CInt(DTselect().Rows(0).Item(0))
         End If
         Return True
     End Function
@@ -321,7 +321,7 @@ Public Class clsDbDrMagam
             SQL.Append("Sum(case gubun When " & ConditionQryKind_BanPum & " then NetG else 0 end) as 반품금액")
             SQL.Append(" From MagamZ_New ")
             SQL.Append(" Where 자료구분 = " & SetInfo(klw))
-            SQL.Append(" AND CD = " & SetInfo.ConditionQryKind_MaeChul)
+            SQL.Append(" AND (gubun = " & ConditionQryKind_MaeChul & " or gubun = " & ConditionQryKind_BanPum & ")")
             SQL.Append(" and CD = " & SetInfo.SawonCode.ToString)
         Else
             SQL.Append("Select ")
@@ -333,7 +333,7 @@ Public Class clsDbDrMagam
             SQL.Append("Sum(case gubun When " & ConditionQryKind_BanPum & " then NetG else 0 end) as 반품금액")
             SQL.Append(" From MagamZ_New ")
             SQL.Append(" Where 자료구분 = " & SetInfo(klw))
-            SQL.Append(" AND CD = " & SetInfo.ConditionQryKind_MaeChul)
+            SQL.Append(" AND (gubun = " & ConditionQryKind_MaeChul & " or gubun = " & ConditionQryKind_BanPum & ")")
             SQL.Append(" and CD = " & SetInfo.SawonCode.ToString)
         End If
         ' Appended after either branch, so both branches share the same date filter.
@@ -359,7 +359,7 @@ Public Class clsDbDrMagam
             SQL.Append("Sum(Totalg-chukG) as GumCash기록건수 ")
             SQL.Append("From MagamZ_New	")
             SQL.Append("Where 자료구분 = " & SetInfo(klw))
-            SQL.Append(" AND CD = " & SetInfo.ConditionQryKind_IpGum)
+            SQL.Append(" AND gubun in (" & SetInfo.ConditionQryKind_IpGum & ")")
             SQL.Append(" and CD = " & SetInfo.SawonCode.ToString)
         Else
             SQL.Append("Select ")
@@ -369,7 +369,7 @@ Public Class clsDbDrMagam
             SQL.Append("Sum(Totalg-chukG) as GumCash기록건수 ")
             SQL.Append("From MagamZ_New	")
             SQL.Append("Where 자료구분 = " & SetInfo(klw))
-            SQL.Append(" AND CD = " & SetInfo.ConditionQryKind_IpGum)
+            SQL.Append(" AND gubun in (" & SetInfo.ConditionQryKind_IpGum & ")")
             SQL.Append(" and CD = " & SetInfo.SawonCode.ToString)
         End If
         ' Appended after either branch, so the date filter applies whichever Xdb branch ran.
