@@ -52,9 +52,9 @@ Public Class clsDbDrPart
             Case eHowSearchPart.Code
                 If SearchStr = "" Then SearchStr = "0"
 
-                strWhere = vbCrLf & " ( A.MEDCODE = '" & Replace(SearchStr, "'", "''") & "'"
+                strWhere = vbCrLf & " WHERE ( A.MEDCODE = '" & Replace(SearchStr, "'", "''") & "' ) "
             Case eHowSearchPart.Part
-                strWhere = vbCrLf & " ( A.MEDNAME like '%" & Replace(SearchStr, "'", "''") & "%'  ) "
+                strWhere = vbCrLf & " WHERE ( A.MEDNAME like '%" & Replace(SearchStr, "'", "''") & "%'  ) "
 
         End Select
 
