@@ -66,7 +66,7 @@ Public Class clsDbDrRecentList
     Public Sub MakeRecentGurae(GuraeKey As Integer)
 
         Me.KindOfRecentList1 = clsDbDrRecentList.eKindOfRecentList.거래처최근거래
-        Me.ItemCode = 0
+        strCondition_ItemCode = ""
         Me.GuraeCode = GuraeKey
         prepare()
     End Sub
@@ -74,7 +74,7 @@ Public Class clsDbDrRecentList
     Public Sub MakeRecentItem(ItemKey As Integer)
 
         Me.KindOfRecentList1 = clsDbDrRecentList.eKindOfRecentList.품목최근거래
-        Me.GuraeCode = 0
+        strCondition_GuraeCode = ""
         Me.ItemCode = ItemKey
         prepare()
     End Sub
@@ -210,7 +210,11 @@ Public Class clsDbDrRecentList
 
         If SelectDataTable(MakeQuery_make2()) Then
 
-            Return CDec(MakeDataTable_make3().Rows(0)("단가"))
+            Dim xDt As DataTable = MakeDataTable_make3()
+            If xDt.Rows.Count > 0 AndAlso xDt.Rows(0)("단가") & "" <> "" Then
+                Return CDec(xDt.Rows(0)("단가"))
+            End If
+            Return 0
 
         Else
             Return 0
@@ -286,13 +290,13 @@ Public Class clsDbDrRecentList
     End Sub
 
     ''' <summary>
-    ''' The first clause is only padded with spaces. Later clauses are added with a leading " and ".
+    ''' The first clause is only padded with spaces. Later clauses are padded the same way, since each already starts with " and ".
     ''' </summary>
     Private Sub GetStringCondition_general(conditionString As String)
         If Me.strCondition_General = "" Then
             Me.strCondition_General = " " & conditionString & " "
         Else
-            Me.strCondition_General &= " and " & conditionString & " "
+            Me.strCondition_General &= " " & conditionString & " "
         End If
     End Sub
     ''' <summary>
@@ -429,12 +433,12 @@ where 1=1 and oc=1 " & vbCrLf
             ' isExistTable and used as the column qualifier.
             If isExistTable(xrow.Replace("select ", "")) Then
 
-                If i > 1 Then
+                If zStringBuilder.Length > 0 Then
                     zStringBuilder.Append(" union" & vbCrLf)
                 End If
                 zStringBuilder.Append(xStr1)
-                zStringBuilder.Append("," & xrow.Replace("select ", "") & ".*" & GetString_Condition() & vbCrLf)
-                zStringBuilder.Append(xStr3)
+                zStringBuilder.Append("," & xrow.Replace("select ", "") & ".*" & vbCrLf)
+                zStringBuilder.Append(xStr3 & GetString_Condition())
                 zStringBuilder.Append(vbCrLf)
 
             End If
@@ -450,6 +454,7 @@ where 1=1 and oc=1 " & vbCrLf
     Private Function MakeQuery_make2() As String
         Dim zstringBuilder As New StringBuilder(1000)
         Dim CollYear As Collection = makeCollYear()
+        Dim xUnion As String = ""
 
         Select Case modCommon.SetInfo.Xdb
             Case "NIEF"
@@ -457,11 +462,10 @@ where 1=1 and oc=1 " & vbCrLf
                     Dim xrow As Object = CollYear.Item(CollYear.Count - i + 1)
                     If isExistTable(xrow.Replace("select ", "")) Then
                         If i = 1 Then
-                            zstringBuilder.Append("select " & strCondition_LastItem & "별칭 'EndSawon 별칭' ,junpo.Gc ,JepumPOP.JpName ")
+                            zstringBuilder.Append(vbCrLf)
                         End If
-                        If i > 1 Then
-                            zstringBuilder.Append(" union" & vbCrLf)
-                        End If
+                        zstringBuilder.Append(xUnion)
+                        xUnion = " union" & vbCrLf
 
                         zstringBuilder.Append("select junpo.Gc ,JepumPOP.JpName ")
                         zstringBuilder.Append(",junpo.JijumPopCode,JijumGuraePop.JijumGuraeName ")
@@ -470,27 +474,26 @@ where 1=1 and oc=1 " & vbCrLf
                         zstringBuilder.Append(",'" & modCommon.SetInfo.SawonTitleName & "' 'EndSawon별칭'")
                         zstringBuilder.Append(",EndSawonBysawon.*")
                         zstringBuilder.Append("," & xrow.Replace("select ", "") & ".*" & vbCrLf)
-                        zstringBuilder.Append(" from junpo left join jUNpoPOP on junpo.JunpoPOPCode= JpPop.JunpoPopCode ")
+                        zstringBuilder.Append(" from junpo left join jepumPop on junpo.jepumpopcode =  jepumpoP.Jepumpopcode ")
                         zstringBuilder.Append("	left join jepum_option on junpo.joc = jepum_option.joc ")
                         zstringBuilder.Append("	join Sawon  on junpo.Sawon= sawon.snCode ")
                         zstringBuilder.Append("	join garaesawon on junpo.gc = garaesawon.gc ")
-                        zstringBuilder.Append("	join GuraePop on junpo.Gcode = guraePop.GuraePopCode	left join JijumGuraePop on junpo.JijumPopCode =JijumGuraePop.JijumGuraePopcode where 1=1 and oc =1 " & GetString_Condition() & vbCrLf)
+                        zstringBuilder.Append("	join GuraePop on junpo.Gcode = guraePop.GuraePopCode	left join JijumGuraePop on junpo.JijumPopCode =JijumGuraePop.JijumGuraePopcode where 1=1 and oc =1 " & GetString_Condition() & strCondition_LastItem & vbCrLf)
 
                     End If
                 Next
             Case Else
                 ' SQL Server requires an alias on a subquery in FROM, which is why the closing
                 ' parenthesis is followed by T.
-                zstringBuilder.Append("select * from (" & strCondition_LastItem & vbCrLf)
+                zstringBuilder.Append("select * from (" & vbCrLf)
                 For i = 1 To CollYear.Count
                     Dim xrow As Object = CollYear.Item(CollYear.Count - i + 1)
                     If isExistTable(xrow.Replace("select ", "")) Then
                         If i = 1 Then
                             zstringBuilder.Append(vbCrLf)
                         End If
-                        If i > 1 Then
-                            zstringBuilder.Append(" union" & vbCrLf)
-                        End If
+                        zstringBuilder.Append(xUnion)
+                        xUnion = " union" & vbCrLf
                         zstringBuilder.Append("select junpo.Gc ,JepumPOP.JpName ")
                         zstringBuilder.Append(",junpo.JijumPopCode,JijumGuraePop.JijumGuraeName ")
                         zstringBuilder.Append(",'" & modCommon.SetInfo.SawonTitleName & "' 'EndSawon별칭'")
@@ -500,7 +503,7 @@ where 1=1 and oc=1 " & vbCrLf
                         zstringBuilder.Append(" left join jepum_option on junpo.joc = jepum_option.joc")
                         zstringBuilder.Append(" join Sawon  on junpo.Sawon= sawon.snCode")
                         zstringBuilder.Append(" join garaesawon on junpo.gc = garaesawon.gc")
-                        zstringBuilder.Append(" join GuraePop on junpo.Gcode = guraePop.GuraePopCode left join JijumGuraePop on junpo.JijumPopCode =JijumGuraePop.JijumGuraePopcode where 1=1 and oc =1 " & GetString_Condition() & vbCrLf)
+                        zstringBuilder.Append(" join GuraePop on junpo.Gcode = guraePop.GuraePopCode left join JijumGuraePop on junpo.JijumPopCode =JijumGuraePop.JijumGuraePopcode where 1=1 and oc =1 " & GetString_Condition() & strCondition_LastItem & vbCrLf)
 
                     End If
                 Next
