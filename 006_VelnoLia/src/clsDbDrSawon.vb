@@ -153,7 +153,7 @@ Public Class clsDbDrSawon
                 sb_Sub.Append("Code = " & a)
             Case eHowSearchSawon.FindCode2
                 If Not IsNumeric(a) Then a = "0"
-                sb_Sub.Append("Code=" & a & " Order by Code")
+                sb_Sub.Append("Code=" & a)
             Case eHowSearchSawon.FindNameNcode2
                 sb_Sub.Append("(Name LIKE '%" & a & "%')")
             Case Else
@@ -164,6 +164,7 @@ Public Class clsDbDrSawon
         sb.Append("           WHERE (")
         sb.Append(sb_Sub)
         sb.Append(")")
+        If b = eHowSearchSawon.FindCode2 Then sb.Append(" Order by Code")
         Return sb.ToString
 
     End Function
@@ -179,7 +180,7 @@ Public Class clsDbDrSawon
     Private Function Update_SQL(ByVal data As Collection, ByVal sb As Text.StringBuilder)
         sb.Append("UPDATE SR_Sawon ")
         sb.Append(" SET name='" & Convert.ToString(data.Item("고객명")).Replace("'", "''") & "',")
-        sb.Append(" gwon='" & Convert.ToString(data.Item("직책".ToString)).Replace("'", "''"))
+        sb.Append(" gwon='" & Convert.ToString(data.Item("직책".ToString)).Replace("'", "''") & "'")
 
         Return sb
     End Function
