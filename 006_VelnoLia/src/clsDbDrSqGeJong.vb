@@ -58,18 +58,18 @@ Public Class clsDbDrSqGeJong
 
         Select Case mHowSearch
             Case clsSetInfo.eHowSearchGejong.FinddNo
-                ' A non-numeric or Nothing value is replaced by 0, so for instance "x" gives dNo=0
-                ' Order By Sortno.
+                ' A non-numeric or Nothing value is replaced by 0, so for instance "x" gives dNo=0,
+                ' sorted by Sortno.
                 If Not IsNumeric(Search) Then Search = "0"
-                mSearchSQL = "dNo=" & Search & " Order By Sortno"
+                mSearchSQL = "dNo=" & Search
             Case clsSetInfo.eHowSearchGejong.FindGejong
-                mSearchSQL = "((Name LIKE '%" & Search & "%'))  Order By Sortno"
+                mSearchSQL = "((Name LIKE '%" & Search & "%'))"
             Case clsSetInfo.eHowSearchGejong.FindOnlyGurae
-                mSearchSQL = "GURAE=1 Order By Sortno"
+                mSearchSQL = "GURAE=1"
         End Select
 
         Dim t As String
-        t = "SELECT *            FROM SQ_Gejong            WHERE (" & mSearchSQL & ")"
+        t = "SELECT *            FROM SQ_Gejong            WHERE (" & mSearchSQL & ") Order By Sortno"
         Return t
     End Function
 End Class
