@@ -286,7 +286,7 @@ Public Class clsDbDrWait : Inherits clsDb
                         ' The CommandText is set once here. MakeCommand clears and re-adds the
                         ' parameters for every row, so each execution gets only that row's values.
                         Query = "UPDATE " & pre_rCode & _
-                                " SET Gu = 1 WHere Gu = 0 AND Code3 = @Code3"
+                                " SET Gu = 1 WHere Gu = 0 AND Code4 = @Code4"
                         Command.CommandText = Query
                         Dim LoopCount As Integer
                         For LoopCount = 0 To Dt.Rows.Count - 1
@@ -374,7 +374,7 @@ Public Class clsDbDrWait : Inherits clsDb
                             ' The statement text is the same on every pass. It is rebuilt inside
                             ' the loop, and MakeCommandSql then replaces the parameters.
                             Query = "UPDATE " & pre_rCode & util.SPACE(1) & _
-                            " SET Gu = 1 WHere Gu = 0 AND Code3 = @Code3"
+                            " SET Gu = 1 WHere Gu = 0 AND Code4 = @Code4"
 
                             Dt.Rows(LoopCount).Item("dno") = dNO
                             Dt.Rows(LoopCount).Item("dDate") = dDateStr(SetInfo.Today)
@@ -419,10 +419,10 @@ Public Class clsDbDrWait : Inherits clsDb
         a.Parameters.Clear()
         '우선순위
         HR.Item("Code3") = 제공일수
-        '번호
-        a.Parameters.Add("@Code3", OleDbType.Integer).Value = dNO
         '수주번호
         a.Parameters.Add("@Code4", OleDbType.Integer).Value = HR.Item("Code4")
+        '번호
+        a.Parameters.Add("@Code3", OleDbType.Integer).Value = dNO
         '등록일자
         a.Parameters.Add("@rDate", OleDbType.VarChar, 8).Value = dDateStr(SetInfo.Today)
         '미출고 
