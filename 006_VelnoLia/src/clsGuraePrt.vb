@@ -89,6 +89,7 @@ Public Class clsGuraePrt
 
         '출력파일 생성
         If InitPrt() = False Then Return False
+        Try
 
         ' Row 0's Gubun is later compared with each row's HyungTaeCode. For example, if row 0
         ' has Gubun 3, only rows with HyungTaeCode 3 are printed, counted and summed.
@@ -238,7 +239,7 @@ Public Class clsGuraePrt
                         nGeumAmt += m_dt.Rows(j)("Yubal1Nam") + m_dt.Rows(j)("Yubal2Nam") '금액
                     End If
                 ElseIf m_dt.Rows(j)("Gubun") = clsSetInfo.eKindOfJunpo.현금입금 Or m_dt.Rows(j)("Gubun") = clsSetInfo.eKindOfJunpo.지점수금 Then
-                    nGeumAmt += m_dt.Rows(j)("Yubal1Nam")
+                    nGeumAmt += m_dt.Rows(j)("Yubal1Nam") + m_dt.Rows(j)("Yubal2Nam")
                     Call PrtByGue("□ئمஜي")
                     Call PrtByGue(CStr(m_dt.Rows(j)("Yubal1Nam") + m_dt.Rows(j)("Yubal2Nam")))
 
@@ -296,7 +297,9 @@ Public Class clsGuraePrt
 
         ' Closing flushes the text the writer has buffered. Without this call the file could
         ' be left incomplete and locked.
-        Call PrintEnd()        '프린트 종료
+        Finally
+            Call PrintEnd()        '프린트 종료
+        End Try
 
         Return True
     End Function
