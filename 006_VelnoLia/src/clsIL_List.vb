@@ -53,6 +53,7 @@ Public Class clsIL_List
         Dim nKey As String
         Dim O_플 As Boolean
         Dim Cnt As Integer
+        Dim JasanLen As Integer
 
         Dim Drr1 As DataRow
 
@@ -140,7 +141,10 @@ Public Class clsIL_List
 
                     End If
                     If O_플 Then
-                        Drr.Item(Decrypt.f(996644)) += Decrypt.f(996656) & SumJasan.Trim
+                        If SumJasan.Length > JasanLen Then
+                            Drr.Item(Decrypt.f(996644)) += Decrypt.f(996656) & SumJasan.Substring(JasanLen).Trim
+                            JasanLen = SumJasan.Length
+                        End If
                     Else
                         ' Rebuilds the note from the first-row text, a count and every fragment
                         ' gathered so far. Cnt has not yet been incremented, so the count equals
@@ -163,6 +167,7 @@ Public Class clsIL_List
                         Drr.Item(Decrypt.f(996974)) = IIf(Drr1.Item(Decrypt.f(996986)).ToString.Trim = "", "", Drr1.Item(Decrypt.f(996994)).ToString) & Decrypt.f(997002) & (Cnt - 1).ToString & Decrypt.f(997012)
                         Drr.Item(Decrypt.f(997020)) += Decrypt.f(997032) & OldJunpump & Decrypt.f(997038) & SumJasan.Trim
                         O_플 = True
+                        JasanLen = SumJasan.Length
 
                     End If
                 End If
