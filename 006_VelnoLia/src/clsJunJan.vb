@@ -54,8 +54,8 @@ Public Class clsJunJan
         '매입(3), 매출(6), 수납(9), 마이너스 수납(12), 과잉급여(28)
         '매출(19),단건반품(29)
         '매입환불(11),매출환불(31),보양식(22)
-        tQuery3 = " WHERE (dType IN ('" & 3 & "','" & 6 & "','" & 9 & "','" & 12 & "','" & 28 & _
-                  "') OR (dType IN ('" & 19 & "','" & 29 & "') AND GuraeCode='" & GuraeCode & _
+        tQuery3 = " WHERE ((dType IN ('" & 3 & "','" & 6 & "','" & 9 & "','" & 12 & "','" & 28 & _
+                  "') AND GuraeCode='" & GuraeCode & "') OR (dType IN ('" & 19 & "','" & 29 & "') AND GuraeCode='" & GuraeCode & _
                   "') OR (dType IN ('" & 11 & "','" & 31 & "','" & 22 & "') AND GuraeCode='" & GuraeCode & "'))"
         ' tQuery3 opens with WHERE and tQuery with AND, so they must be joined in this order.
         ' Example: opening 1000, this sum 300 and refunds 50 give 1250.
