@@ -146,7 +146,7 @@ Public Class clsMiniPrinter
     ''' height and width values in the range 0 to 255.
     ''' </summary>
     Public Sub WriteBarCode(ByVal length As Integer, ByVal data As String)
-        printWriter.Write(Chr(&H1D) & "k" & Chr(barCodeHeightValue))
+        printWriter.Write(Chr(&H1D) & "k" & Chr(&H65) & Chr(barCodeHeightValue))
         printWriter.Write(Chr(&H66) & Chr(barCodeWidthValue))
         printWriter.Write(Chr(&H67) & Chr(barCodeHriValue))
         printWriter.Write(Chr(&H69) & Chr(barCodeHriCharValue))
@@ -209,10 +209,13 @@ Public Class clsMiniPrinter
             printWriter.Close()
             If SetInfo.PrtPort.Contains("LPT") Then
                 Dim s As String = ""
-                Dim sp As IO.Ports.SerialPort =
-                 My.Computer.Ports.OpenSerialPort(SetInfo.PrtPort)
-                sp.Encoding = System.Text.Encoding.GetEncoding(949)
-                sp.Close()
+                Try
+                    Dim sp As IO.Ports.SerialPort =
+                     My.Computer.Ports.OpenSerialPort(SetInfo.PrtPort)
+                    sp.Encoding = System.Text.Encoding.GetEncoding(949)
+                    sp.Close()
+                Catch spEx As Exception
+                End Try
             End If
             Select Case SetInfo.PrtPort.ToUpper
                 Case "COM1", "COM2"
@@ -359,9 +362,8 @@ Public Class clsMiniPrinter
     Public Function StrMidB(ByVal str As String, ByVal Start As Integer, Optional ByVal length As Integer = 0) As String
         Dim utf8 As Byte()
         Try
-            ' A length of 0 means the rest of the string. With Start 0 this asks for one byte too
-            ' many, which the byte-count check on the next lines brings back to the full length.
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            ' A length of 0 means the rest of the string, from Start to the last byte.
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
             utf8 = Encoding.GetEncoding(949).GetBytes(str)
             If utf8.Length < length Then length = StrLengthB(str)
             Dim rest As String = ""
