@@ -6,7 +6,7 @@
 ''' </summary>
 Public Class clsMiniPrtWin
     Private mFontA, mFontDoubleWidthHeight, mFontB, mFontC, mFontD As Font
-    Private mBrush As Brush
+    Private mBrush As Brush = Brushes.Black
     Private mPen As Pen
     Private mGraphics As Graphics
     ''' <summary>
@@ -108,7 +108,7 @@ Public Class clsMiniPrtWin
                     '잘린 글자가 공백으로 바뀐 경우 출력한 부분만 제거
                     mBuffer = mBuffer.Substring(mstr.Length - 1)
                 Else
-                    mBuffer = mBuffer.Replace(mstr, "")
+                    mBuffer = mBuffer.Substring(mstr.Length)
                 End If
 
                 '성공: A+ ' A+"B"+" "로 합쳐진경우 동시에 출력됨.
@@ -306,7 +306,7 @@ Public Class clsMiniPrtWin
     Public Function StrMidB(ByVal str As String, ByVal Start As Integer, Optional ByVal length As Integer = 0) As String
         'ex) mid( "Unicode ", 4, 2)=> "od"
         Try
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
             Dim b() As Byte
             Dim tStr As String = ""
             ' GetEncoding(0) is the system default ANSI code page, so byte positions follow that
