@@ -94,10 +94,11 @@ Public Class clsPanme
                 If db수주보류.SaveWaitData(DtILPanme) Then
                     If fm.ck내역인쇄.Checked Then
                         ' Printing goes ahead only when the WAIT_RECI setting reads exactly 2. Any
-                        ' other value shows the failure message and leaves the sub before the
-                        ' success message and the reset, although the held order is already saved.
+                        ' other value shows the failure message, resets to a new slip because the
+                        ' held order is already saved, and leaves the sub before the success message.
                         If util.cfg숫자(sec.SHOW_LEDGER, sec.WAIT_RECI, "") <> 2 Then
                             MsgBox(">수주 전표 인쇄 실패.")
+                            NewPanme신규판매()
                             Exit Sub
                         End If
 
@@ -791,22 +792,25 @@ Public Class clsPanme
         Dim mConn As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
         mConn.Open()
 
-        Dim mCmd As OleDb.OleDbCommand = mConn.CreateCommand()
+        Try
+            Dim mCmd As OleDb.OleDbCommand = mConn.CreateCommand()
 
-        If p현금승인번호 <> "" Then
-            mCmd.CommandText = "UPDATE A" & r전표번호 & " PRTDRV_IDX=? where 코드=1"
-            mCmd.Parameters.Clear()
-            mCmd.Parameters.AddWithValue("@IDX", YEAR4(일자) & p현금승인번호)
-            mCmd.ExecuteNonQuery()
-        End If
+            If p현금승인번호 <> "" Then
+                mCmd.CommandText = "UPDATE A" & r전표번호 & " SET PRTDRV_IDX=? where 코드=1"
+                mCmd.Parameters.Clear()
+                mCmd.Parameters.AddWithValue("@IDX", YEAR4(일자) & p현금승인번호)
+                mCmd.ExecuteNonQuery()
+            End If
 
-        If p카드승인번호 <> "" Then
-            mCmd.CommandText = "UPDATE A" & r전표번호 & " PRTAPP_IDX=? where 코드=-1"
-            mCmd.Parameters.Clear()
-            mCmd.Parameters.AddWithValue("@IDX", YEAR4(일자) & p카드승인번호)
-            mCmd.ExecuteNonQuery()
-        End If
-        mConn.Close()
+            If p카드승인번호 <> "" Then
+                mCmd.CommandText = "UPDATE A" & r전표번호 & " SET PRTAPP_IDX=? where 코드=-1"
+                mCmd.Parameters.Clear()
+                mCmd.Parameters.AddWithValue("@IDX", YEAR4(일자) & p카드승인번호)
+                mCmd.ExecuteNonQuery()
+            End If
+        Finally
+            mConn.Close()
+        End Try
     End Function
 
 #End Region
@@ -879,6 +883,7 @@ Public Class clsPanme
         DtILPanme.Clear()
         DtILPanme_Spec.Clear()
         PreItem_Spec = 1
+        p현금승인번호 = "" : p카드승인번호 = ""
 
         If Not Me.dbDrGurae.Find(SetInfo.SomaeCode) Then
             Do
@@ -980,8 +985,7 @@ Public Class clsPanme
                     End If
                 End If
 
-                Me.PanmeTable.F판매전표_품목추가(dbDrItem.InfoSelect, PreItem_Spec, Eahap, "")
-                Return True
+                Return Me.PanmeTable.F판매전표_품목추가(dbDrItem.InfoSelect, PreItem_Spec, Eahap, "")
             End If
 
             TmpCon = New OleDb.OleDbConnection(config.ConnStr)
@@ -993,7 +997,7 @@ Public Class clsPanme
 
             TmpSpecPat = ItemUT.F주문패턴환경복수처리(TmpCode)
             DT2거존 = New DataTable
-            sql = "SELECT 주문패턴 FROM ITNAME WHERE 품목코드='" & TmpCode.Replace("'", "''") & "'"
+            sql = "SELECT 주문패턴, 거존표시 FROM ITNAME WHERE 품목코드='" & TmpCode.Replace("'", "''") & "'"
             sql = UNION_ALL_전표(config.x서버시계.Year, config.svSTARTYEAR, sql, -1)
             RS = New OleDb.OleDbDataAdapter(sql, TmpCon)
             RS.Fill(DT2거존)
@@ -1079,6 +1083,7 @@ Public Class clsPanme
                 End If
             End If
 
+            TmpCon.Close()
             Return False
 
         Else '일반모드
