@@ -90,7 +90,7 @@ Public Class clsPanmeTable
         Set(ByVal Value As Decimal)
             If RowKey <> dcTargetRowNo And Value <> 0 Then
                 dblTempEa = Value
-                NormalEa = mDT.Rows.Find(RowKey)("qty")
+                NormalEa = mDT.Rows.Find(RowKey)("Naeyuk")
                 TempRowkey = RowKey
 
                 F단가수량변경(RowKey)
@@ -217,6 +217,7 @@ Public Class clsPanmeTable
                 InfoMessage(value.ToString & "% 할인적용됨", True) = eMsg.할인성공
             Else
                 ErrorMessage = eMsg.할인율입력에러
+                Exit Sub
             End If
         End If
         F단가수량변경(mDT.Rows(mDT.Rows.Count - 1)("BCode"))
@@ -348,7 +349,6 @@ Public Class clsPanmeTable
         Dim Tempr As DataRow
         Tempr = mDT.NewRow
         With Tempr
-            .Item("BCode") = drItem("Bcode")
             ' itName is built from the item's itemCode, with Juk appended on a new line when it is
             ' not empty. The itemCode column below receives the item's itemName.
             .Item("itName") = drItem("itemCode") & IIf(drItem("Juk") <> "", vbCrLf & drItem("Juk"), "")
@@ -405,7 +405,7 @@ Public Class clsPanmeTable
         drTemp = mDT.Rows.Find(BCode)
 
         With drTemp
-            Dim vatKind As clsSetInfo.eItemVat = CType(drTemp("부가세"), clsSetInfo.eItemVat)
+            Dim vatKind As clsSetInfo.eItemVat = CType(drTemp("Vatsauceip"), clsSetInfo.eItemVat)
             If vatKind = clsSetInfo.eItemVat.과세 Then
                 Select Case CByte(Ptr("PanmeType1"))
                     Case 2, 3
@@ -430,7 +430,8 @@ Public Class clsPanmeTable
             ' totals in CalcDatas.
             If .Item("gongeup") < 0 Then
                 If is_Has_부가세(drTemp) Then
-                    With New fmAskSaveVat
+                    Using frmAsk As New fmAskSaveVat
+                    With frmAsk
                         .Text = "부가세 확인"
                         .pnInfo.TitleText = "부가세 확인대상"
 
@@ -464,6 +465,7 @@ Public Class clsPanmeTable
                             Return False
                         End If
                     End With
+                    End Using
                 End If
             End If
 
@@ -567,29 +569,26 @@ Public Class clsPanmeTable
             ' Rows whose jackyo text ends in "현" are left out of 총부가세except현.
             If drRIGHT(s문서.Trim, 1) <> "현" Then
                 부가세else아닌것 += mDT.Rows(ix)("Vat")
-                If SetInfo.DoVat Then 부가세else아닌것 += mDT.Rows(ix)("Vat")
             End If
 
         Next
 
-        ' Each amount passes through CSng before CDec, so it is held to Single precision of about
-        ' seven significant digits. Whole amounts up to 16,777,216 come back unchanged, but
-        ' 123,456,789 returns as 123,456,792.
+        ' Each amount is stored as a Decimal at full precision.
         dctotal.Clear()
-        dctotal.Add(CDec(CSng(본지판매금액)), "총정상금액")
-        dctotal.Add(CDec(CSng(매출총이익)), "총점포매출액")
-        dctotal.Add(CDec(CSng(부가세else아닌것)), "총부가세except현")
-        dctotal.Add(CDec(CSng(타사판매금액)), "총타사매출수금액")
+        dctotal.Add(CDec(본지판매금액), "총정상금액")
+        dctotal.Add(CDec(매출총이익), "총점포매출액")
+        dctotal.Add(CDec(부가세else아닌것), "총부가세except현")
+        dctotal.Add(CDec(타사판매금액), "총타사매출수금액")
         ' 타사 amounts accumulate as negatives and are flipped here so the totals read positive. For
         ' example, one row with gongeup -9,091 and Vat -909 gives 총타사매출금액 10,000.
-        dctotal.Add(CDec(CSng(타사매출금액 * (-1))), "총타사매출금액")
-        dctotal.Add(CDec(CSng(타사입점판매금액 * (-1))), "총타사입점수금액")
+        dctotal.Add(CDec(타사매출금액 * (-1)), "총타사매출금액")
+        dctotal.Add(CDec(타사입점판매금액 * (-1)), "총타사입점수금액")
         ' Adds normal sales to the still-negative 타사 and discount amounts: 50,000 + (-10,000) +
         ' (-5,000) = 35,000.
-        dctotal.Add(CDec(CSng(본지판매금액 + 타사매출금액 + 할인금액)), "") ' 본지전표구분별합계-본지매출총액
-        dctotal.Add(CDec(CSng(타사판매금액 + 타사입점판매금액)), "총타사매출입금")
+        dctotal.Add(CDec(본지판매금액 + 타사매출금액 + 할인금액), "") ' 본지전표구분별합계-본지매출총액
+        dctotal.Add(CDec(타사판매금액 + 타사입점판매금액), "총타사매출입금")
         ' The negative discount amount is flipped, so a -5,000 discount row reports 5,000.
-        dctotal.Add(CDec(CSng(할인금액 * (-1))), "총인센티브금액")
+        dctotal.Add(CDec(할인금액 * (-1)), "총인센티브금액")
     End Sub
 
     ''' <summary>
@@ -813,7 +812,7 @@ Public Class clsPanmeTable
             Else
                 row대기자료.Item("KindOfJunpo") = clsSetInfo.eKindOfJunpo.지점외출
             End If
-            BonjiDoCode = row대기자료.Item("Customercode")
+            BonjiDoCode = row대기("customercode")
 
             perItemVatzip = row대기("Docode")
             EA = row대기("qty")
