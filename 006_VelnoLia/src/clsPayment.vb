@@ -318,10 +318,11 @@ Public Class clsPayment
         mMoneyCard = mMoneyKeyInCard
         mMoneyChange = mMoneyKeyInCash + mMoneyBank + mMoneyCard - TotGum
         mMoneyChange = IIf(mMoneyChange > 0, mMoneyChange, 0)
-        mMoneyChangeJunJan = mMoneyKeyInCard + mMoneyCash + mMoneyCard - mTotGumWithJunJan
+        mMoneyChangeJunJan = mMoneyKeyInCash + mMoneyBank + mMoneyCard - mTotGumWithJunJan
         mMoneyChangeJunJan = IIf(mMoneyChangeJunJan > 0, mMoneyChangeJunJan, 0)
 
         mMoneyCard = mMoneyKeyInCard
+        mMoneyCash = mMoneyKeyInCash - mMoneyChange
         mMoneyRemain = GetRemain()
         mMoneyMisu = GetMisu()
 
@@ -338,10 +339,11 @@ Public Class clsPayment
         mMoneyBank = mMoneyKeyInBank
         mMoneyChange = mMoneyKeyInCash + mMoneyCard + MoneyBank - TotGum
         mMoneyChange = IIf(mMoneyChange > 0, mMoneyChange, 0)
-        mMoneyChangeJunJan = mMoneyKeyInBank + mMoneyCard + mMoneyCash - TotGum
-        mMoneyChangeJunJan = IIf(mMoneyChange > 0, mMoneyChange, 0)
+        mMoneyChangeJunJan = mMoneyKeyInBank + mMoneyCard + mMoneyKeyInCash - mTotGumWithJunJan
+        mMoneyChangeJunJan = IIf(mMoneyChangeJunJan > 0, mMoneyChangeJunJan, 0)
 
         mMoneyBank = mMoneyKeyInBank
+        mMoneyCash = mMoneyKeyInCash - mMoneyChange
 
         mMoneyRemain = GetRemain()
         mMoneyMisu = GetMisu()
@@ -448,7 +450,6 @@ Public Class clsPayment
         m입금사원 = "이체"
         mCardName = mBankName
         m입금액 = mMoneyBank
-        m입금액 = ""
         m거스름돈 = ""
         mRec분납행사코드 = ""
         sChodanGubun = ""
