@@ -177,7 +177,6 @@ Public Class clsPayment_Multi
 		str차대구분 = "2"
 		str적요 = str은행명
 		str금액 = CStr(mon은행)
-		str금액 = ""
 		str수금 = ""
 		str예비1 = ""
 		str예비2 = ""
