@@ -263,6 +263,8 @@ Public Class clsRecieptPrint
                             ' 32-column item text.
                             If Not IsDBNull(kim.Rows(i)("unit")) AndAlso kim.Rows(i)("unit").ToString().Trim() <> "" Then
                                 FreeService = "(" & kim.Rows(i)("unit") & ")"
+                            Else
+                                FreeService = ""
                             End If
 
                             mp.Print(itemText, 32, clsMiniPrinter.ePrintAlign.Left)
@@ -276,6 +278,8 @@ Public Class clsRecieptPrint
                                 Else
                                     mp.Print(util.SPACE(1), 15, clsMiniPrinter.ePrintAlign.Left)
                                 End If
+                            Else
+                                mp.Print(util.SPACE(1), 15, clsMiniPrinter.ePrintAlign.Left)
                             End If
 
                             mp.Print(NumStr(kim.Rows(i)("qty")), 8, clsMiniPrinter.ePrintAlign.Center)
@@ -470,10 +474,10 @@ Public Class clsRecieptPrint
                     End If
 
 
-                    '정보 추가 _ 전월금액
+                    '정보 추가 _ 잔액
                     If SetInfo.PrtJan = True And (pPreAmount <> 0 Or gumyuk_last_Money <> 0) Then
 
-                        mp.Print("전월금액", 15, clsMiniPrinter.ePrintAlign.Left)
+                        mp.Print("잔액", 15, clsMiniPrinter.ePrintAlign.Left)
 
                         mp.PrintLine(IIf(pPreAmount + gumyuk_last_Money = 0, "완납", NumStr(pPreAmount + gumyuk_last_Money) + "원"), 25, clsMiniPrinter.ePrintAlign.Center)
 
