@@ -161,22 +161,24 @@ Public Class clsRecieptWinprt
                     StrVatGubun = "과세품명"
                 End If
 
-                ' For the "과세품명" classification, str품명 is not rebuilt here, so it keeps the text
-                ' built for an earlier row.
+                ' Each known classification rebuilds str품명 from this row's MokMyung.
                 If StrVatGubun = "품명" Then
                     str품명 = "품명 " & m_dt.Rows(i).Item("MokMyung")
                 ElseIf StrVatGubun = "면세품명" Then
                     str품명 = "면세" & util.SPACE(1) & m_dt.Rows(i).Item("MokMyung")
+                ElseIf StrVatGubun = "과세품명" Then
+                    str품명 = "과세" & util.SPACE(1) & m_dt.Rows(i).Item("MokMyung")
                 End If
 
                 ' Standard and Amount are appended only when they are non-null and not blank after
-                ' trimming. strMokJeok is not cleared between rows.
+                ' trimming. strMokJeok is cleared for each row.
                 If Not IsDBNull(m_dt.Rows(i).Item("Standard")) Then
                     If m_dt.Rows(i).Item("Standard").ToString.Trim <> "" Then
                         str품명 += " " & m_dt.Rows(i).Item("Standard")
                     End If
                 End If
 
+                strMokJeok = ""
                 If Not IsDBNull(m_dt.Rows(i).Item("Amount")) Then
                     If m_dt.Rows(i).Item("Amount").ToString.Trim <> "" Then
                         strMokJeok = "  " & m_dt.Rows(i).Item("Amount") & ""
@@ -186,8 +188,8 @@ Public Class clsRecieptWinprt
                 ' text, 40 in all.
                 m_clsMiniPrt.Print(str품명, 32, clsMiniPrtWin.ePrintAlign.LeftAlign)
                 m_clsMiniPrt.PrintLine(strMokJeok, 8, clsMiniPrtWin.ePrintAlign.CenterAlign)
-                ' When Suryang is null, no quantity cell is printed at all, so the price and
-                ' amount cells that follow start further left.
+                ' When Suryang is null or blank, an empty quantity cell keeps the price and
+                ' amount cells in their columns.
                 If Not IsDBNull(m_dt.Rows(i).Item("Suryang")) Then
                     '-> 수량
                     If m_dt.Rows(i).Item("Suryang").ToString.Trim <> "" Then
@@ -195,6 +197,8 @@ Public Class clsRecieptWinprt
                     Else
                         m_clsMiniPrt.Print(util.SPACE(1), 15, clsMiniPrtWin.ePrintAlign.LeftAlign)
                     End If
+                Else
+                    m_clsMiniPrt.Print(util.SPACE(1), 15, clsMiniPrtWin.ePrintAlign.LeftAlign)
                 End If
 
 
@@ -204,12 +208,12 @@ Public Class clsRecieptWinprt
 
                 m_clsMiniPrt.Print(NumStr(CDec(m_dt.Rows(i).Item("MiSu"))), 6, clsMiniPrtWin.ePrintAlign.CenterAlign)
 
-                ' For plain "품명" rows, the printed amount is ChulGum + MiSu, while sumPum adds
-                ' Danga + MiSu. Example: Danga 10000, MiSu 1000 and ChulGum 9000 print 10,000 and
-                ' add 11000 to sumPum, 9000 to sumPumminusDC and 1000 to sumDC.
+                ' For plain "품명" rows, the printed amount is ChulGum + MiSu, and sumPum adds the
+                ' same amount. Example: Danga 10000, MiSu 1000 and ChulGum 9000 print 10,000 and
+                ' add 10000 to sumPum, 9000 to sumPumminusDC and 1000 to sumDC.
                 If StrVatGubun = "품명" Then
                     m_clsMiniPrt.PrintLine(NumStr(CDec(m_dt.Rows(i).Item("ChulGum") + m_dt.Rows(i).Item("MiSu"))), 11, clsMiniPrtWin.ePrintAlign.CenterAlign)
-                    sumPum += m_dt.Rows(i).Item("Danga") + m_dt.Rows(i).Item("MiSu")
+                    sumPum += m_dt.Rows(i).Item("ChulGum") + m_dt.Rows(i).Item("MiSu")
                     sumPumminusDC += m_dt.Rows(i).Item("ChulGum")
                     sumDC += m_dt.Rows(i).Item("MiSu")
                 Else
