@@ -142,13 +142,16 @@ Partial Public Class clsSetInfo
         Dim DrNetProcess() As Process = Process.GetProcesses 'System.Diagnostics.Process
 
         ' DrNetPath is read from the INI again on every iteration. String equality here is ordinal
-        ' and case-sensitive, so a match needs the module path to equal the uppercased setting
-        ' exactly.
+        ' and ignores case, so the module path matches the uppercased setting whatever its
+        ' casing.
         For Each DrNet In DrNetProcess
             'Process름 DrNetProcess를 이용해서 받아온 프로세스 전부를 검사하여 DrNet 절대경로와 같으면 True
-            If DrNet.MainModule.FileName = modCommon.SetInfo.DrNetPath Then
-                Return True
-            End If
+            Try
+                If String.Equals(DrNet.MainModule.FileName, modCommon.SetInfo.DrNetPath, StringComparison.OrdinalIgnoreCase) Then
+                    Return True
+                End If
+            Catch ex As Win32Exception
+            End Try
         Next
 
         Return False
