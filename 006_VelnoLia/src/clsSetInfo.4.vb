@@ -270,6 +270,7 @@ Cre22:
 
 564:    Dim db As New clsDb
 565:    mJijomInfoTbl = New DataTable
+        mJijomInfoTbl.Columns.Add("nJijomCode", GetType(Integer))
 566:    If db.SelectDataTable(mSql) = True Then
 567:        mJijomInfoTbl = db.DTselect
 568:        Return True
