@@ -20,7 +20,7 @@ Partial Public Class clsSetInfo
 
     Public Property LeftMarginVAT() As Single
         Get
-            Dim sTmp As String = IIf(mIni.ReadString("PrinterOption", "LeftMarginVAT1") = "", "55", mIni.ReadString("PrinterOption", "LeftMarginVAT"))
+            Dim sTmp As String = IIf(mIni.ReadString("PrinterOption", "LeftMarginVAT") = "", "55", mIni.ReadString("PrinterOption", "LeftMarginVAT"))
             Return IIf(IsNumeric(sTmp), CSng(sTmp), 41)
         End Get
         Set(ByVal Value As Single)
@@ -32,7 +32,7 @@ Partial Public Class clsSetInfo
 
     Public Property CenterMarginVAT() As Single
         Get
-            Dim sTmp As String = IIf(mIni.ReadString("PrinterOption", "CenterMarginVAT1") = "", "0", mIni.ReadString("PrinterOption", "CenterMarginVAT"))
+            Dim sTmp As String = IIf(mIni.ReadString("PrinterOption", "CenterMarginVAT") = "", "0", mIni.ReadString("PrinterOption", "CenterMarginVAT"))
             Return IIf(IsNumeric(sTmp), CSng(sTmp), 0)
         End Get
         Set(ByVal Value As Single)
@@ -154,7 +154,7 @@ Partial Public Class clsSetInfo
 
     Public Property ShortCut_Type1() As Boolean
         Get
-            If mIni.ReadString("ShortCut", "Type") <> "Type1" Then
+            If mIni.ReadString("ShortCut", "Type") <> "Type2" Then
                 Return True
             Else
                 Return False
