@@ -112,7 +112,7 @@ Partial Public Class clsSetInfo
     '주문출고 시에 견적으로 대체
     Public Property 수주를견적으로대체() As Boolean
         Get
-            If kfr.ReadString("전표관련", "수주를견적으로대체", "False") = "False" Then Return True
+            If kfr.ReadString("전표관련", "수주를견적으로대체", "False") = "True" Then Return True
             Return False
         End Get
         Set(ByVal value As Boolean)
@@ -122,7 +122,7 @@ Partial Public Class clsSetInfo
 
     Public Property ShowDanwi() As Boolean
         Get
-            If kfr.ReadString("전표관련", "ShowDanwi", "False") = "False" Then Return True
+            If kfr.ReadString("전표관련", "ShowDanwi", "False") = "True" Then Return True
             Return False
         End Get
         Set(ByVal value As Boolean)
@@ -133,7 +133,7 @@ Partial Public Class clsSetInfo
     '계산서출력에서 단위 대신 박스입수를 출력한다...
     Public Property 단위대신박스입수() As Boolean
         Get
-            If kfr.ReadString("전표관련", "계산서박스입수출력", "False") = "False" Then Return True
+            If kfr.ReadString("전표관련", "계산서박스입수출력", "False") = "True" Then Return True
             Return False
         End Get
         Set(ByVal value As Boolean)
@@ -157,7 +157,7 @@ Partial Public Class clsSetInfo
     '출고해도 서랍 나가게 설정..
     Public Property UseDrawer() As Boolean
         Get
-            If kfr.ReadString("전표관련", "출고해도서랍나가게", "False") = "False" Then Return True
+            If kfr.ReadString("전표관련", "출고해도서랍나가게", "False") = "True" Then Return True
             Return False
         End Get
         Set(ByVal value As Boolean)
@@ -323,7 +323,7 @@ Partial Public Class clsSetInfo
 
     Public Property RunDrNet() As Boolean
         Get
-            If kfr.ReadString("전표관련", "RunDrNet", "true") = "False" Then
+            If kfr.ReadString("전표관련", "RunDrNet", "true") = "True" Then
                 Return True
             Else
                 Return False
