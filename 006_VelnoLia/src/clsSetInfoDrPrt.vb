@@ -84,12 +84,12 @@ Public Class clsSetInfoDrPrt
         End Set
     End Property
     ''' <summary>
-    ''' Reads True only when the stored value is exactly "--"; a missing key or "++" reads as False.
+    ''' Reads True only when the stored value is exactly "++"; a missing key or "--" reads as False.
     ''' The setter also caches the value in mzt.
     ''' </summary>
     Public Property UseDrawer() As Boolean
         Get
-            If mza.ReadString("PRTEx", "Change") = "--" Then Return True
+            If mza.ReadString("PRTEx", "Change") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
@@ -111,11 +111,11 @@ Public Class clsSetInfoDrPrt
         End Set
     End Property
     ''' <summary>
-    ''' True only when the stored value is exactly "--"; a missing key reads as False.
+    ''' True only when the stored value is exactly "++"; a missing key reads as False.
     ''' </summary>
     Public Property PrtKeep() As Boolean
         Get
-            If mza.ReadString("PRTEx", "Keep") = "--" Then Return True
+            If mza.ReadString("PRTEx", "Keep") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
@@ -213,11 +213,11 @@ Public Class clsSetInfoDrPrt
         End Set
     End Property
     ''' <summary>
-    ''' True only when the stored value is exactly "--"; a missing key reads as False.
+    ''' True only when the stored value is exactly "++"; a missing key reads as False.
     ''' </summary>
     Public Property RunDrNet() As Boolean
         Get
-            If mza.ReadString("VelnoLia", "RunDrNet") = "--" Then Return True
+            If mza.ReadString("VelnoLia", "RunDrNet") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
@@ -250,9 +250,8 @@ Public Class clsSetInfoDrPrt
     End Property
     ''' <summary>
     ''' Walks every running process and compares its main module path with DrNetPath from the shared
-    ''' modCommon.SetInfo instance. The comparison is case-sensitive and DrNetPath is always
-    ''' uppercase, so only an uppercase process path can match. Reading MainModule of a process the
-    ''' current user cannot open throws, and the exception reaches the caller.
+    ''' modCommon.SetInfo instance. The comparison ignores case, since DrNetPath is always uppercase.
+    ''' A process whose MainModule the current user cannot open is skipped.
     ''' </summary>
     Private Function IsRunDrNet() As Boolean
         Dim ProcessList As System.Diagnostics.Process()
@@ -261,7 +260,10 @@ Public Class clsSetInfoDrPrt
         ProcessList = System.Diagnostics.Process.GetProcesses()
         For iCount = 0 To ProcessList.Length - 1
             procs = ProcessList(iCount)
-            If procs.MainModule.FileName = modCommon.SetInfo.DrNetPath Then Return True
+            Try
+                If String.Equals(procs.MainModule.FileName, modCommon.SetInfo.DrNetPath, StringComparison.OrdinalIgnoreCase) Then Return True
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         Next
         Return False
     End Function
@@ -532,11 +534,11 @@ Public Class clsSetInfoDrPrt
 #End Region
 #Region "사입 수불집계 인쇄시 전표 저장"
     ''' <summary>
-    ''' True only when the stored value is exactly "--"; a missing key reads as False.
+    ''' True only when the stored value is exactly "++"; a missing key reads as False.
     ''' </summary>
     Public Property SaveId() As Boolean
         Get
-            If mza.ReadString("SaveId", "Save") = "--" Then Return True
+            If mza.ReadString("SaveId", "Save") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
@@ -710,12 +712,12 @@ Public Class clsSetInfoDrPrt
     End Property
 #Region "운송장 인쇄설정"
     ''' <summary>
-    ''' The delivery-slip print flags read True only for an exact "--". A missing key reads as
+    ''' The delivery-slip print flags read True only for an exact "++". A missing key reads as
     ''' False.
     ''' </summary>
     Public Property DVPrintList() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrtList") = "--" Then Return True
+            If mza.ReadString("SaveId", "DVPrtList") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
@@ -727,7 +729,7 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property DVPrintKEEP() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrinKeep") = "--" Then Return True
+            If mza.ReadString("SaveId", "DVPrinKeep") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
@@ -736,7 +738,7 @@ Public Class clsSetInfoDrPrt
     End Property
     Public Property DVPrintGUM() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrintGUM") = "--" Then Return True
+            If mza.ReadString("SaveId", "DVPrintGUM") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
@@ -745,7 +747,7 @@ Public Class clsSetInfoDrPrt
     End Property
     Public Property DVPrintDetail() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrintDetail") = "--" Then Return True
+            If mza.ReadString("SaveId", "DVPrintDetail") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
