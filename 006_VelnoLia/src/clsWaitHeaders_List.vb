@@ -64,14 +64,14 @@ Public Class clsWaitHeaders_List
                     RowIndex = 1
                     TelverexMeno2 = ""
                     DR = DTReturn.NewRow
-                    DR("수주일") = Dr0("수주일")
+                    DR(SetInfo.SujuName & "일") = Dr0("수주일")
 
                     '"수주명1"
                     DR(SetInfo.SujuName & "1") = Dr0("수주명").ToString.Replace(NewMeno, "") & "외" & Format(Dr0("합계수량"), "@")
                     '"수주명2"
                     DR(SetInfo.SujuName & "2") = Dr0("수주명").ToString.Replace(SetInfo.SujuName & SetInfo.PosName, "")
 
-                    DR("수주금액") = Dr0("수주금액")
+                    DR(SetInfo.SujuName & "금액") = Dr0("수주금액")
                     DR("입금금액") = Dr0("입금금액")
                     ' Later rows of the same category are folded in only when their 공장코드 matches
                     ' this one; rows with another 공장코드 leave no trace in the result.
@@ -154,6 +154,11 @@ Public Class clsWaitHeaders_List
         DC = New DataColumn
         DC.DataType = Type.GetType("System.String")
         DC.ColumnName = "거래처검색코드"
+        DTReturn.Columns.Add(DC)
+
+        DC = New DataColumn
+        DC.DataType = Type.GetType("System.String")
+        DC.ColumnName = "입금금액"
         DTReturn.Columns.Add(DC)
     End Sub
 
