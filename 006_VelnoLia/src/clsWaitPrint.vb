@@ -137,8 +137,8 @@ Public Class clsWaitPrint
                     ' Column widths 15+8+6+11 add up to the 40-column line used throughout; a
                     ' third argument of 1 right-aligns the text.
                     prt.Print("품명", 15, 0)
-                    prt.Print("단가", 8, 1)
-                    prt.Print("수량", 6, 1)
+                    prt.Print("수량", 8, 1)
+                    prt.Print("단가", 6, 1)
                     prt.PrintLine("금액", 11, 1)
 
                     prt.PrintHLine()
@@ -176,7 +176,7 @@ Public Class clsWaitPrint
                             ' The prefix marks sales and returns on the slip; the return prefix
                             ' has one space after the marker.
                             SbTmp2 = "거>" & kin.Rows(rowJ)("JepumName")
-                        ElseIf kindOfOut = "반품" Then
+                        Else
                             SbTmp2 = "반>" & util.SPACE(1) & kin.Rows(rowJ)("JepumName")
                         End If
 
@@ -223,6 +223,8 @@ Public Class clsWaitPrint
                                 prt.Print(util.SPACE(1), 15, 0)
                             End If
 
+                        Else
+                            prt.Print(util.SPACE(1), 15, 0)
                         End If
 
 
