@@ -262,6 +262,7 @@ Public Class crystalButton : Inherits System.Windows.Forms.UserControl
             ' This brush is a starting value. It is replaced below whenever myHL is 0 or 1, the
             ' only values the shown handlers assign.
             myBrush2 = New Drawing2D.LinearGradientBrush(gfrmRect, tempTopGradientColor, myHLColor, 90.0F)
+            Dim mStartBrush As Drawing2D.LinearGradientBrush = myBrush2
             ' At angle 90 the first colour is at the top. The four cases are: hover and up gives
             ' top to highlight; hover and down gives highlight to top; away and up gives top to
             ' bottom; away and down gives bottom to top. Swapping the pair makes a pressed face
@@ -281,6 +282,7 @@ Public Class crystalButton : Inherits System.Windows.Forms.UserControl
                 End If
 
             End If
+            If myBrush2 IsNot mStartBrush Then mStartBrush.Dispose()
             Dim mRadius As Integer = 0
             ' The right and bottom edges are Width-1 and Height-1 so that DrawPath's 1-pixel pen
             ' stays inside the bitmap. For an 80x24 button they are 79 and 23.
@@ -314,7 +316,8 @@ Public Class crystalButton : Inherits System.Windows.Forms.UserControl
             ' the outline as one closed shape.
             path.CloseFigure()
             .FillPath(myBrush2, path)
-            .DrawPath(New Pen(mBorderColor2), path)
+            Dim mPen As New Pen(mBorderColor2)
+            .DrawPath(mPen, path)
             Dim strFormat As New Drawing.StringFormat()
             Dim strFormatBottom As New Drawing.StringFormat()
             Dim myBrush, myBrush3 As Drawing2D.LinearGradientBrush
@@ -357,11 +360,21 @@ Public Class crystalButton : Inherits System.Windows.Forms.UserControl
                     .DrawString(myCaptionText, Me.Font, myBrush, mLayoutRectangle, strFormat)
                 End If
             End If
+            mPen.Dispose()
+            myBrush2.Dispose()
+            myBrush.Dispose()
+            myBrush3.Dispose()
+            path.Dispose()
+            strFormat.Dispose()
+            strFormatBottom.Dispose()
         End With
         Dim graphs As Graphics
         ' The bitmap is drawn through CreateGraphics rather than the Paint event's Graphics, which
         ' is why setters and mouse handlers can call DrawButton directly, outside any paint.
         graphs = Me.CreateGraphics
         graphs.DrawImageUnscaled(mBitmap, 0, 0)
+        graphs.Dispose()
+        mGraphic.Dispose()
+        mBitmap.Dispose()
     End Sub
 End Class
