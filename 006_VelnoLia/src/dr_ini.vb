@@ -50,7 +50,7 @@ Public Class Dr_ini
             ap.Fill(dt)
             dv = New DataView(dt)
             dv.RowStateFilter = DataViewRowState.CurrentRows
-            dv.Sort = "ID, SortKey"
+            dv.Sort = "ID"
 
         Catch e As Exception
             util.F에러리포트(TMR.설정파일오류 & e.Message, "에러", False)
@@ -80,7 +80,7 @@ Public Class Dr_ini
         Dim dr As DataRow = ds_DRW_INI.Tables(section).Rows(0)
         Dim str As String
         If Array.IndexOf(KEYS, key) = -1 Then CONFIG배열읽기(section)
-        If Array.IndexOf(KEYS, key) > -1 Then
+        If Array.IndexOf(KEYS, key) > -1 AndAlso dr.Table.Columns.Contains(key) Then
             str = dr(key).ToString
         Else
             str = defaultValue
@@ -151,6 +151,7 @@ Public Class Dr_ini
         Dim dr As DataRow
         Dim dt As DataTable
         Dim sr As StreamReader = New StreamReader(_FileName, Encoding.UTF8)
+        Try
         Dim strline As String = sr.ReadLine()
         Do While Not strline Is Nothing
             If Not (strline = "") And Not strline.StartsWith(";") Then
@@ -169,7 +170,7 @@ Public Class Dr_ini
                     isAddRow = False
                 Else
                     If Not skip_add Then
-                        Dim strs() As String = strline.Split("=")
+                        Dim strs() As String = strline.Split(New Char() {"="c}, 2)
                         If strs(0).Length <= 10 AndAlso dt.Columns(strs(0)) Is Nothing Then
                             dt.Columns.Add(strs(0))
                             If strs.Length = 2 Then dr(strs(0)) = strs(1) Else dr(strs(0)) = ""
@@ -181,7 +182,9 @@ Public Class Dr_ini
             strline = sr.ReadLine()
         Loop
         If isAddRow Then dt.Rows.Add(dr)
-        sr.Close()
+        Finally
+            sr.Close()
+        End Try
     End Sub
 
     Public Sub CONFIG배열읽기(ByVal section As String)
