@@ -119,6 +119,7 @@ Public Class eMailCount
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "자료 읽기 오류")
             Me.Cursor = Cursors.Arrow
+            Exit Sub
         End Try
         fpS.RowCount = 0
 
@@ -149,12 +150,12 @@ Public Class eMailCount
                 Dim v건수 As New ArrayList
                 Dim v중량 As New ArrayList
                 Dim dr As DataRow
-                Dim idx, 중량 As Integer
+                Dim idx As Integer, 중량 As Decimal
                 Dim s받는인 As String
                 For i = 0 To dt통계.Rows.Count - 1
                     dr = dt통계.Rows(i)
                     s받는인 = NullToStr(dr("도착국"))
-                    중량 = NullToStr(dr("중량"))
+                    중량 = NullToNum(dr("중량"))
                     idx = v도착국.IndexOf(s받는인)
                     If idx = -1 Then
                         v도착국.Add(s받는인)
@@ -186,12 +187,12 @@ Public Class eMailCount
                 Dim v건수 As New ArrayList
                 Dim v중량 As New ArrayList
                 Dim dr As DataRow
-                Dim idx, 중량 As Integer
+                Dim idx As Integer, 중량 As Decimal
                 Dim s받는인 As String
                 For i = 0 To dt통계.Rows.Count - 1
                     dr = dt통계.Rows(i)
                     s받는인 = NullToStr(dr("도착국"))
-                    중량 = NullToStr(dr("중량"))
+                    중량 = NullToNum(dr("중량"))
                     idx = v도착국코드.IndexOf(s받는인)
                     If idx = -1 Then
                         v도착국.Add(NullToStr(dr("")))
@@ -305,6 +306,7 @@ Public Class eMailCount
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "우편월별통계")
             Me.Cursor = Cursors.Arrow
+            Exit Sub
         Finally
             con.Close()
         End Try
