@@ -104,7 +104,8 @@ Public Class eTaxBuy
                         {"거래처명", "", ""}, _
                         {"사업번호", "", ""}, _
                         {"사업자등록", "", ""}, _
-                        {"구매코드", "", ""}}
+                        {"구매코드", "", ""}, _
+                        {"EDI", "", ""}}
             .spEXTEND = New String(-1, -1) {}
             .fp정의(False, True)
         End With
@@ -318,21 +319,26 @@ Public Class eTaxBuy
 
         Dim bOK As Boolean
         Dim strqry As String
-        ' Writes the selected partner's business number and name, the office name, the date from
-        ' config.x가상시계 and this PC's name onto every 전표등록마스타 row in a fixed voucher-date range.
-        ' The WHERE clause does not narrow the rows by partner.
+        ' Clears the selected partner's business number, and writes its name, the office name, the date from
+        ' config.x가상시계 and this PC's name, on the 전표등록마스타 rows in a fixed voucher-date range.
+        ' The WHERE clause narrows the rows to those holding the selected business number.
         strqry = "UPDATE 전표등록마스타" & _
                     " SET"
 
-        strqry = strqry & " [EDI거래처]='" & Replace(Me.tb사업번호.Text, "'", "''") & "', " & _
+        strqry = strqry & " [EDI거래처]='', " & _
                             " [폐기진료처] = '" & Replace(Me.tb상호.Text, "'", "''") & "', " & _
                             " [폐기진료과] = '" & Replace(config.xJIGWON명, "'", "''") & "', " & _
                             " [수정일] = " & "#" & Format(config.x가상시계, "yyyy-MM-dd") & "#" & " , " & _
                             " [수정자PC] = '" & Replace(config.xCPU, "'", "''") & "' " & _
-                    " WHERE 전표일자 BETWEEN '2007-11-02' AND '2007-12-31'"
+                    " WHERE 전표일자 BETWEEN '2007-11-02' AND '2007-12-31'" & _
+                    " AND [EDI거래처] = '" & Replace(Me.tb사업번호.Text, "'", "''") & "'"
 
         Dim strErr As String = ""
         bOK = UtilWebService.NoneQryHome(strqry, strErr)
+        If Not bOK Then
+            MsgBox(strErr, MsgBoxStyle.Critical, "DB 저장")
+            Exit Sub
+        End If
         ' Reloads both grids after the update. The detail grid stays empty until a row is clicked
         ' again.
         Call F조회(Me.tb사업번호.Text)
