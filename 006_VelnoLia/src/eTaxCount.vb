@@ -56,7 +56,7 @@ Public Class eTaxCount
         dt1.Value = CTOD(drLEFT(DTOC(x서버시계, False, 0), 8) & "01")
         dt2.Value = x서버시계
 
-        Me.cb양식.DataSource = {"사업자등록번호별", "엑셀리스트"}
+        Me.cb양식.DataSource = {"엑셀리스트", "사업자등록번호별"}
         ' Setting the index raises SelectedIndexChanged, but bLOAD is still False so no query runs
         ' here; the first query is the explicit F조회 call near the end of Load.
         Me.cb양식.SelectedIndex = 1
