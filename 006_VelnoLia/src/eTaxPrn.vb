@@ -189,7 +189,7 @@ Public Class eTaxPrn
             da1.Fill(dt1)
 
             '패스워드 일치한거 있으면
-            If dt1.Rows.Count > 0 Then
+            If CInt(dt1.Rows(0)(0)) > 0 Then
                 cmdOLE.CommandText = "Update 사업자등록 Set 사업자번호 = ?, 대표자성명='미등록', 업태='전산업', 업종='전산업', 사업장주소 = ?, 패스워드 = ?,연번 = ? Where 연번 = ?"
                 cmdOLE.Parameters.AddWithValue("@사업자번호", cb사업자번호.Text)
                 cmdOLE.Parameters.AddWithValue("@사업장주소", config.svCOMPANY)
@@ -339,15 +339,15 @@ Public Class eTaxPrn
                 fpS.Cells(i1, o유틸.pos("계산서번호", True, True)).Text = util.NullToStr(.Item("출력번호"))
                 fpS.Cells(i1, o유틸.pos("전송번호", True, True)).Text = util.NullToStr(.Item("전송번호"))
 
-                fpS.Cells(i1, o유틸.pos("국세청승인번호", True, True)).Text = util.NullToStr(.Item("국세청승인번호"))
+                fpS.Cells(i1, o유틸.pos("국세청승인번호", True, True)).Text = util.NullToStr(F열값(dt.Rows(i), "국세청승인번호"))
                 fpS.Cells(i1, o유틸.pos("전산발행상태", True, True)).Text = VatUtil.P전자계산서상태(util.NullToStr(.Item("전송번호")), False)
 
-                fpS.Cells(i1, o유틸.pos("총금액", True, True)).Text = util.TRG(util.NullToNum(.Item("총금액")), config.xxPICGUM)
-                fpS.Cells(i1, o유틸.pos("공급가액", True, True)).Text = util.TRG(util.NullToNum(.Item("총금액")), config.xxPICGUM)
-                fpS.Cells(i1, o유틸.pos("세액", True, True)).Text = util.TRG(util.NullToNum(.Item("총금액")) + util.NullToNum(.Item("부가세")), config.xxPICGUM)
+                fpS.Cells(i1, o유틸.pos("총금액", True, True)).Text = util.TRG(util.NullToNum(F열값(dt.Rows(i), "총금액")), config.xxPICGUM)
+                fpS.Cells(i1, o유틸.pos("공급가액", True, True)).Text = util.TRG(util.NullToNum(F열값(dt.Rows(i), "총금액")), config.xxPICGUM)
+                fpS.Cells(i1, o유틸.pos("세액", True, True)).Text = util.TRG(util.NullToNum(F열값(dt.Rows(i), "부가세")), config.xxPICGUM)
                 fpS.Cells(i1, o유틸.pos("거래처사업자번호", True, True)).Text = util.NullToStr(.Item("사업자번호"))
-                fpS.Cells(i1, o유틸.pos("거래처명", True, True)).Text = util.NullToStr(.Item("거래처명"))
-                fpS.Cells(i1, o유틸.pos("품목", True, True)).Text = util.NullToStr(.Item("품목"))
+                fpS.Cells(i1, o유틸.pos("거래처명", True, True)).Text = util.NullToStr(F열값(dt.Rows(i), "거래처명"))
+                fpS.Cells(i1, o유틸.pos("품목", True, True)).Text = util.NullToStr(F열값(dt.Rows(i), "품목"))
                 fpS.Cells(i1, o유틸.pos("계산서번호", True, True)).Value = util.NullToNum(.Item("사업자번호"))
                 fpS.Cells(i1, o유틸.pos("전송버젼", True, True)).Value = a전산번호
                 '신버젼, 구버젼
@@ -520,7 +520,7 @@ Public Class eTaxPrn
             s전송버젼1 = fpS.Cells(i, o유틸.pos("전송버젼", True, True)).Text
 
             If i복수공급자1 >= 1 Then
-                If s전송구분1 = "매출" OrElse (Not rd매출만.Checked AndAlso s전송구분1 = "매입" AndAlso s전송버젼1 = "신버전") Then
+                If s전송구분1 = "매출" OrElse (Not rd매출만.Checked AndAlso s전송구분1 = "매입" AndAlso s전송버젼1 = "1") Then
                     is저장대상있음 = True
                     o전송번호목록 = o전송번호목록 + (CStr(i전송번호1) + ",")
                 End If
@@ -547,13 +547,16 @@ Public Class eTaxPrn
         con1 = New OleDbConnection(config.ConnStr)
         con1.Open()
 
-        For k = 0 To dt1.Rows.Count - 1
-            i전송번호1 = dt1.Rows(k)("전송번호")
-            If VAT자동저장(con1, dt1.Rows(k), i전송번호1, False) = True Then
-                i매출건수 = i매출건수 + 1
-            End If
-        Next
-        con1.Close()
+        Try
+            For k = 0 To dt1.Rows.Count - 1
+                i전송번호1 = dt1.Rows(k)("전송번호")
+                If VAT자동저장(con1, dt1.Rows(k), i전송번호1, False) = True Then
+                    i매출건수 = i매출건수 + 1
+                End If
+            Next
+        Finally
+            con1.Close()
+        End Try
 
         If i매출건수 = 0 Then
             MsgBox("자동저장할 계산서건수가 존재하지 않습니다.", MsgBoxStyle.OkOnly)
@@ -595,8 +598,8 @@ Public Class eTaxPrn
         cmd.Parameters.Add("전자세금계산서관리번호", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("총금액", OleDb.OleDbType.Decimal)
         cmd.Parameters.Add("부가세", OleDb.OleDbType.Decimal)
-        cmd.Parameters.Add("발행일자", OleDb.OleDbType.VarChar, 5)
-        cmd.Parameters.Add("작성일자", OleDb.OleDbType.VarChar, 5)
+        cmd.Parameters.Add("발행일자", OleDb.OleDbType.VarChar, 10)
+        cmd.Parameters.Add("작성일자", OleDb.OleDbType.VarChar, 10)
         cmd.Parameters.Add("승인번호", OleDb.OleDbType.VarChar, 13)
         cmd.Parameters.Add("정비구분", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("계산서번호", OleDb.OleDbType.VarChar, 30)
@@ -636,6 +639,10 @@ Public Class eTaxPrn
         cmd.Parameters.Add("작성분류", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("발행분류", OleDb.OleDbType.Integer)
         cmd.Parameters.Add("권", OleDb.OleDbType.VarChar, 10)
+        cmd.Parameters.Add("외상", OleDb.OleDbType.VarChar)
+        cmd.Parameters.Add("비고", OleDb.OleDbType.VarChar)
+        cmd.Parameters.Add("eTAX_SEQ", OleDb.OleDbType.Integer)
+        cmd.Parameters.Add("전송구분", OleDb.OleDbType.Integer)
 
         Dim s승인번호 As String
         Dim s일자 As String
@@ -687,7 +694,7 @@ Public Class eTaxPrn
             cmd.Parameters("발행일자").Value = ""
             cmd.Parameters("계산서번호").Value = ""
             cmd.Parameters("승인번호").Value = ""
-            전산발행상태 = util.NullToStr(.Item("전송번호"))
+            전산발행상태 = VatUtil.P전자계산서상태(util.NullToStr(.Item("전송번호")), False)
 
             Select Case 전산발행상태
                 Case "승인대기"
@@ -795,7 +802,7 @@ Public Class eTaxPrn
             cmd.Parameters("비고").Value = util.NullToStr(.Item("비고"))
             cmd.Parameters("eTAX_SEQ").Value = eTAX_SEQ
             cmd.Parameters("전송구분").Value = 1
-            cmd.Parameters("매출매입구분").Value = util.NullToStr(.Item("매입구분"))
+            If cmd.Parameters("매출매입구분").Value Is Nothing Then cmd.Parameters("매출매입구분").Value = util.NullToStr(.Item("매입구분"))
 
             Try
                 cmd.CommandText = "Insert Into 전자세금계산서관리 Values(@FILE명, @정비구분, @발행구분, @계산서번호, @img1, @img2, @승인번호, " +
@@ -825,4 +832,9 @@ Public Class eTaxPrn
 
         Call F비밀번호변경없이_일회성_리스트보여주기()
     End Sub
+
+    Private Function F열값(ByVal row As DataRow, ByVal s열이름 As String) As Object
+        If row.Table.Columns.Contains(s열이름) Then Return row.Item(s열이름)
+        Return DBNull.Value
+    End Function
 End Class
