@@ -58,10 +58,10 @@ Public Class eTaxReCount
         Dim cTemp As String
 
         cTemp = ""
-        ' Builds, for example, "checkedTXT" or "uncheckedHTM" from the current checkbox and format
+        ' Builds, for example, "CT" or "UH" from the current checkbox and format
         ' choice.
-        cTemp &= StrIF(ck첨부내용입력.Checked, "checked", "unchecked")
-        If rdTXT.Checked Then cTemp &= "TXT" Else cTemp &= "HTM"
+        cTemp &= StrIF(ck첨부내용입력.Checked, "C", "U")
+        If rdTXT.Checked Then cTemp &= "T" Else cTemp &= "H"
 
         If c읽은내용 <> cTemp Then
             cfg(c섹션key0, cTemp)
@@ -106,9 +106,9 @@ Public Class eTaxReCount
         ' format radio button.
         ck첨부내용입력.Checked = BooIF(SUBS(c읽은내용, 1, 1) = "C", True, False)
         If SUBS(c읽은내용, 2, 1) = "T" Then
-            rdHTM.Checked = True
-        Else
             rdTXT.Checked = True
+        Else
+            rdHTM.Checked = True
         End If
 
 
