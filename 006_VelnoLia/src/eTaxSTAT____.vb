@@ -62,8 +62,8 @@ Public Class eTaxSTAT사용안함
                 ' Overwrites SEQ with the record's own SEQ column. The SQL in bt실행_Click uses this
                 ' value.
                 SEQ = Convert.ToInt32(util.NullToNum(.Item("SEQ")))
-                ' The label shows the status after it passes through P전자계산서상태. F최신상태읽기 returns the
-                ' raw STAT column instead.
+                ' The label shows the status after it passes through P전자계산서상태. F최신상태읽기 passes the
+                ' STAT column through the same function.
                 Label1.Text = "계산서상태: " + tmpSTAT
                 Label2.Text = util.NullToStr(.Item("NAME")) + "님 거래처(" + util.NullToStr(.Item("ACCTCD"))
                 Label3.Text = util.NullToStr(.Item("PNAME")) + " 전표번호(" + util.TRG(util.NullToNum(.Item("PICGUM")), config.xxPICGUM, "") + "-" + util.TRG(util.NullToNum(.Item("JUGUM")), config.xxPICGUM, "")
@@ -83,7 +83,7 @@ Public Class eTaxSTAT사용안함
 
         If dt_DOC_NUMBER.Rows.Count > 0 Then
             With dt_DOC_NUMBER.DefaultView(0)
-                tmpSTAT = util.NullToStr(.Item("STAT"))
+                tmpSTAT = VatUtil.P전자계산서상태(util.NullToStr(.Item("STAT")), False)
             End With
         Else
             MsgBox("DB에 등록된 전자자금 계산서 건을 찾지 못했습니다..")
@@ -133,9 +133,12 @@ Public Class eTaxSTAT사용안함
                 sqlCmd = conn.CreateCommand
                 ' SEQ is an Integer, so the concatenated text is always a plain number. The
                 ' connection is opened and closed around this single command.
-                sqlCmd.CommandText = "DELETE FROM NE_VTX_CANCEL WHERE   DOCNO = " & Me.SEQ
-                sqlCmd.ExecuteNonQuery()
-                conn.Close()
+                Try
+                    sqlCmd.CommandText = "DELETE FROM NE_VTX_CANCEL WHERE   DOCNO = " & Me.SEQ
+                    sqlCmd.ExecuteNonQuery()
+                Finally
+                    conn.Close()
+                End Try
                 cReturn = "SUCSESS"
 
                 Me.Close()
@@ -146,9 +149,12 @@ Public Class eTaxSTAT사용안함
                 sqlCmd = conn.CreateCommand
                 ' Reissue sets STAT and TERR to '98' and clears bigo on every row whose pdocd
                 ' equals SEQ.
-                sqlCmd.CommandText = "UPDATE NE_VTX_VOUCHER SET STAT ='98', TERR ='98',bigo = '' WHERE   pdocd  = " & Me.SEQ
-                sqlCmd.ExecuteNonQuery()
-                conn.Close()
+                Try
+                    sqlCmd.CommandText = "UPDATE NE_VTX_VOUCHER SET STAT ='98', TERR ='98',bigo = '' WHERE   pdocd  = " & Me.SEQ
+                    sqlCmd.ExecuteNonQuery()
+                Finally
+                    conn.Close()
+                End Try
 
                 cReturn = "SUCSESS"
                 Me.Close()
@@ -170,9 +176,12 @@ Public Class eTaxSTAT사용안함
                 conn.Open()
 
                 sqlCmd = conn.CreateCommand
-                sqlCmd.CommandText = "DELETE FROM NE_VTX_CANCEL WHERE   DOCNO  = " & Me.SEQ
-                sqlCmd.ExecuteNonQuery()
-                conn.Close()
+                Try
+                    sqlCmd.CommandText = "DELETE FROM NE_VTX_CANCEL WHERE   DOCNO  = " & Me.SEQ
+                    sqlCmd.ExecuteNonQuery()
+                Finally
+                    conn.Close()
+                End Try
                 cReturn = "SUCSESS"
                 Me.Close()
 
