@@ -35,8 +35,8 @@ Partial Class fmAsk
         Me.btCancel.BKColor = System.Drawing.Color.White
         Me.btCancel.BorderColor = System.Drawing.Color.DarkBlue
         Me.btCancel.BottomGreadientColor = System.Drawing.Color.LightSteelBlue
-        Me.btCancel.CaptionText = "Đồng ý"
-        Me.btCancel.CaptionTextBottom = "OK"
+        Me.btCancel.CaptionText = "NO"
+        Me.btCancel.CaptionTextBottom = "NO"
         Me.btCancel.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btCancel.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.btCancel.FontBottom = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -59,8 +59,8 @@ Partial Class fmAsk
         Me.btOk.BKColor = System.Drawing.Color.White
         Me.btOk.BorderColor = System.Drawing.Color.DarkBlue
         Me.btOk.BottomGreadientColor = System.Drawing.Color.LightSteelBlue
-        Me.btOk.CaptionText = "NO"
-        Me.btOk.CaptionTextBottom = "NO"
+        Me.btOk.CaptionText = "Đồng ý"
+        Me.btOk.CaptionTextBottom = "OK"
         Me.btOk.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btOk.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.btOk.FontBottom = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
