@@ -5,7 +5,7 @@ Partial Public Class fmAskPrtReciept
 	''' written back only on OK, so cancelling leaves the stored memos unchanged.
 	''' </summary>
 	Private Sub LinkEditMemo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkEditMemo.LinkClicked
-		Dim fm As fmMemo = New fmMemo()
+		Using fm As fmMemo = New fmMemo()
 		With fm
 			.tbMemo.Text = SetInfo.MiniMemo
 			.tbMemo2.Text = SetInfo.MiniMemo2
@@ -15,6 +15,7 @@ Partial Public Class fmAskPrtReciept
 				SetInfo.MiniMemo2 = .tbMemo2.Text
 			End If
 		End With
+		End Using
 	End Sub
 
 	''' <summary>
