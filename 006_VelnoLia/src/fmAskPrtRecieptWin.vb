@@ -17,7 +17,7 @@ Public Class fmAskPrtRecieptWin
     Dim fntBoldSmall As Font
     Dim fntLarge As Font
     Dim extraSpace As Single
-    Dim txtBrush As Brush
+    Dim txtBrush As Brush = Brushes.Black
     Dim linePen As Pen
     Dim curRow As DataRow
     Dim printImage As Bitmap
@@ -191,8 +191,8 @@ Public Class fmAskPrtRecieptWin
             Dim eucJpEncoding As System.Text.Encoding = System.Text.Encoding.GetEncoding(TWD(1041490))
             Dim unicodeString As String = str
             Dim unicodebytes() As Byte
-            ' A length of 0 means "to the end", computed as the byte count minus Start plus 1.
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            ' A length of 0 means "to the end", computed as the byte count minus Start.
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
             unicodebytes = eucJpEncoding.GetBytes(unicodeString)
             If unicodebytes.Length < length Then
                 length = StrLengthB(str)
@@ -275,6 +275,7 @@ Public Class fmAskPrtRecieptWin
             printImage.SetResolution(300, 300)
             e.Graphics.DrawImage(printImage, 1, 1)
             If System.IO.File.Exists(F도장파일()) = True Then
+                printImage.Dispose()
                 printImage = New Bitmap(F도장파일)
                 printImage.SetResolution(300, 300)
                 ' The stamp file, when present, is stamped once in each half, at 85 mm across and
@@ -282,6 +283,7 @@ Public Class fmAskPrtRecieptWin
                 e.Graphics.DrawImage(printImage, Xml2dpi(85), Xml2dpi(35))
                 e.Graphics.DrawImage(printImage, Xml2dpi(85) + partOffset, Xml2dpi(35))
             End If
+            printImage.Dispose()
             DrawDepositPart(e.Graphics, partNo)
             ' The same part is drawn a second time with offsetX set to partOffset, producing the
             ' right-hand copy, and offsetX is then restored to zero.
@@ -296,11 +298,13 @@ Public Class fmAskPrtRecieptWin
             printImage.SetResolution(300, 300)
             e.Graphics.DrawImage(printImage, 1, 1)
             If System.IO.File.Exists(F도장파일()) = True Then
+                printImage.Dispose()
                 printImage = New Bitmap(F도장파일)
                 printImage.SetResolution(300, 300)
                 e.Graphics.DrawImage(printImage, Xml2dpi(85), Xml2dpi(35))
                 e.Graphics.DrawImage(printImage, Xml2dpi(85) + partOffset, Xml2dpi(35))
             End If
+            printImage.Dispose()
 
             DrawReceiptPart(e.Graphics, partNo)
             offsetX = partOffset
