@@ -29,7 +29,7 @@ Public Class fmAskPrtVat
     ''' <summary>
     ''' Brush passed to every MakeCenter, MakeLeft and MakeRight call for the text colour.
     ''' </summary>
-    Private vatbrush As Brush
+    Private vatbrush As Brush = Brushes.Black
     ''' <summary>
     ''' Pen used by MakeLSt for rectangle outlines.
     ''' </summary>
@@ -197,9 +197,9 @@ Public Class fmAskPrtVat
     ''' </summary>
     Public Function StrMidB(ByVal str As String, ByVal Start As Integer, Optional ByVal length As Integer = 0) As String
         Try
-            ' A length of 0 means "to the end", StrLengthB - Start + 1. For "AB" at Start 0 that
-            ' is 3, and the check below then caps it at the 2-byte UTF-8 count.
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            ' A length of 0 means "to the end", StrLengthB - Start. For "AB" at Start 0 that
+            ' is 2, the whole UTF-8 byte count.
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
 
             Dim strByte() As Byte = System.Text.Encoding.GetEncoding("UTF-8").GetBytes(str)
 
@@ -208,7 +208,7 @@ Public Class fmAskPrtVat
             End If
 
             Dim temp As String = ""
-            temp = System.Text.Encoding.GetEncoding("EUC-KR").GetString(strByte, Start, length)
+            temp = System.Text.Encoding.GetEncoding("UTF-8").GetString(strByte, Start, length)
 
             ' If the decoded piece does not occur in str, its last character is swapped for one
             ' space, so the result keeps its character count.
@@ -256,6 +256,7 @@ Public Class fmAskPrtVat
         ' the two copies.
         Blank = JoInToNumber(1)
         kwan = JoInToNumber(126)
+        If _frmPrtImg IsNot Nothing Then _frmPrtImg.Dispose()
         _frmPrtImg = New Bitmap(My.Resources.blank300)
         ' Setting 300 dpi before creating the Graphics makes the inch page unit map to 300 pixels
         ' per inch, whatever resolution the resource stores.
@@ -272,14 +273,23 @@ Public Class fmAskPrtVat
         ' or 5 inches down.
         Select Case kindOfMakeImage
             Case eKindOfMakeImage.공급받는자용 'BgImage
-                g.DrawImage(Local_MakeBackImage(eKindOfBgImage.공급받는자용), MarginLeft, Blank)
+                Using bm = Local_MakeBackImage(eKindOfBgImage.공급받는자용)
+                    g.DrawImage(bm, MarginLeft, Blank)
+                End Using
             Case eKindOfMakeImage.공급자용
-                g.DrawImage(Local_MakeBackImage(eKindOfBgImage.공급자용), MarginLeft, Y)
+                Using bm = Local_MakeBackImage(eKindOfBgImage.공급자용)
+                    g.DrawImage(bm, MarginLeft, Y)
+                End Using
             Case Else
-                g.DrawImage(Local_MakeBackImage(eKindOfBgImage.공급받는자용), MarginLeft, Blank)
+                Using bm = Local_MakeBackImage(eKindOfBgImage.공급받는자용)
+                    g.DrawImage(bm, MarginLeft, Blank)
+                End Using
                 Y = Blank + kwan ' 공급받는자
-                g.DrawImage(Local_MakeBackImage(eKindOfBgImage.공급자용), MarginLeft, Y)
+                Using bm = Local_MakeBackImage(eKindOfBgImage.공급자용)
+                    g.DrawImage(bm, MarginLeft, Y)
+                End Using
         End Select
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' Draws one invoice copy. It creates the shared fonts, sets imgbmp to 300 dpi in hundredths of
@@ -333,6 +343,7 @@ Public Class fmAskPrtVat
             Dim bmp As New Bitmap(F도장파일)
             bmp.SetResolution(300, 300)
             g1.DrawImage(bmp, JoInToNumber(86), JoInToNumber(25))
+            bmp.Dispose()
         End If
 
         ' Measured once on g1 and reused as the bank line's box height.
@@ -422,6 +433,7 @@ Public Class fmAskPrtVat
         vatFont보통Bold.Dispose()
         vatFont세목.Dispose()
         vatFont세목Bold.Dispose()
+        g1.Dispose()
         Return imgbmp
     End Function
     ''' <summary>
