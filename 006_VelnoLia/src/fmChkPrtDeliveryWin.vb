@@ -22,7 +22,7 @@ Public Class fmChkPrtDeliveryWin
     Private ft14 As System.Drawing.Font
     Private ft20 As System.Drawing.Font
     Private SetMargin As Single
-    Private B As System.Drawing.Brush
+    Private B As System.Drawing.Brush = System.Drawing.Brushes.Black
     Private p As System.Drawing.Pen
     Private dr As DataRow
     Private bmp As System.Drawing.Bitmap
@@ -189,7 +189,7 @@ Public Class fmChkPrtDeliveryWin
     Public Function StrMidB(ByVal str As String, ByVal Start As Integer, Optional ByVal length As Integer = 0) As String
         Dim ASCIIBytes() As Byte
         Try
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
             ASCIIBytes = System.Text.Encoding.GetEncoding("ks_c_5601-1987").GetBytes(str)
             If ASCIIBytes.Length < length Then
                 length = StrLengthB(str)
@@ -266,6 +266,7 @@ Public Class fmChkPrtDeliveryWin
         ' lines up with the millimetre positions used for the text.
         bmp.SetResolution(300, 300)
         e.Graphics.DrawImage(bmp, 1, 1)
+        bmp.Dispose()
 
 
         ' Without the item file, only the blank form image is printed.
@@ -298,6 +299,7 @@ Public Class fmChkPrtDeliveryWin
                 bmp = New Bitmap(My.Resources.Ipgum)
                 bmp.SetResolution(300, 300)
                 e.Graphics.DrawImage(bmp, 1, 585)
+                bmp.Dispose()
                 ' The stamp image, when its file exists, goes 85 mm across and 35 mm down on both
                 ' copies of the lower form.
                 If IO.File.Exists(MainUt.F도장파일.ToUpper) Then
@@ -305,6 +307,7 @@ Public Class fmChkPrtDeliveryWin
                     bmp.SetResolution(300, 300)
                     e.Graphics.DrawImage(bmp, MmtoPoint(85), MmtoPoint(35) + 585)
                     e.Graphics.DrawImage(bmp, MmtoPoint(85) + PrtLnX, MmtoPoint(35) + 585)
+                    bmp.Dispose()
                 End If
                 '공급받는자(을)
                 prtIpgum(e.Graphics, newln)
@@ -317,11 +320,13 @@ Public Class fmChkPrtDeliveryWin
                 bmp = New Bitmap(My.Resources.Youngsu)
                 bmp.SetResolution(300, 300)
                 e.Graphics.DrawImage(bmp, 1, 585)
+                bmp.Dispose()
                 If IO.File.Exists(MainUt.F도장파일.ToUpper) Then
                     bmp = New Bitmap(MainUt.F도장파일)
                     bmp.SetResolution(300, 300)
                     e.Graphics.DrawImage(bmp, MmtoPoint(85), MmtoPoint(35) + 585)
                     e.Graphics.DrawImage(bmp, MmtoPoint(85) + PrtLnX, MmtoPoint(35) + 585)
+                    bmp.Dispose()
                 End If
                 '공급받는자(영수)
                 prtYoungsu(e.Graphics, newln)
