@@ -14,7 +14,7 @@ Public Class fmChkPrtGurae
     ''' </summary>
     Private fontBody As Font, fontTitle As Font, fontBold As Font, fontLarge As Font
     Private lineHeight As Single
-    Private textBrush As Brush
+    Private textBrush As Brush = Brushes.Black
     Private linePen As Pen
     Private rowData As DataRow
     Private bmp As System.Drawing.Bitmap
@@ -186,7 +186,7 @@ Public Class fmChkPrtGurae
         Dim bytes() As Byte
         Dim result As String
         Try
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
             bytes = System.Text.Encoding.GetEncoding("").GetBytes(str)
             If bytes.Length < length Then
                 length = StrLengthB(str)
@@ -275,6 +275,7 @@ Public Class fmChkPrtGurae
         bmp = New System.Drawing.Bitmap(My.Resources.blank300)
         bmp.SetResolution(300, 300)
         e.Graphics.DrawImage(bmp, 1, 1)
+        bmp.Dispose()
 
         ' Vertical position of the next seal form, starting at 5 units. After the first seal is
         ' drawn it moves down by copyOffset, so with both boxes checked the second form lands on
@@ -284,12 +285,14 @@ Public Class fmChkPrtGurae
             bmp = New System.Drawing.Bitmap(My.Resources.gr_to)
             bmp.SetResolution(300, 300)
             e.Graphics.DrawImage(bmp, 1, gura)
+            bmp.Dispose()
             ' The stamp image is drawn at 74 mm by 25 mm inside each form, and only when its file
             ' exists.
             If File.Exists(MainUt.F도장파일().ToUpper) Then
                 bmp = New System.Drawing.Bitmap(MainUt.F도장파일())
                 bmp.SetResolution(300, 300)
                 e.Graphics.DrawImage(bmp, MmToUnit(74), MmToUnit(25) + gura)
+                bmp.Dispose()
             End If
             gura = gura + copyOffset
         End If
@@ -297,10 +300,12 @@ Public Class fmChkPrtGurae
             bmp = New System.Drawing.Bitmap(My.Resources.gr_from)
             bmp.SetResolution(300, 300)
             e.Graphics.DrawImage(bmp, 1, gura)
+            bmp.Dispose()
             If File.Exists(MainUt.F도장파일().ToUpper) Then
                 bmp = New System.Drawing.Bitmap(MainUt.F도장파일())
                 bmp.SetResolution(300, 300)
                 e.Graphics.DrawImage(bmp, MmToUnit(74), MmToUnit(25) + gura)
+                bmp.Dispose()
             End If
         End If
         lineHeight = fontBody.GetHeight(e.Graphics)
@@ -468,8 +473,8 @@ Public Class fmChkPrtGurae
             End If
         End If
 
-        ' Only "BY" rows on the first copy feed the page sums.
-        If addTotal And lines(0) = "BY" Then
+        ' Only item rows (not "BY") on the first copy feed the page sums.
+        If addTotal And lines(0) <> "BY" Then
             totalAmt = totalAmt + anVal
             bs002Sum = bs002Sum + bs002
             bs003Sum = bs003Sum + bs003
@@ -508,7 +513,7 @@ Public Class fmChkPrtGurae
     ''' gives 2. The values are late-bound Objects from printData.
     ''' </summary>
     Private Function PageCount(ByVal perPage As Integer) As Integer
-        If printData.Item("Z1.JIJI") Mod perPage > 0 Then
+        If printData.Item("Z2.DosizeL") Mod perPage > 0 Then
             Return printData.Item("Z2.DosizeL") \ perPage + 1
         Else
             Return printData.Item("Z2.DosizeL") / perPage
@@ -531,8 +536,8 @@ Public Class fmChkPrtGurae
         ' DrDate must convert with CDate, or the header throws.
         aStr = Format(CDate(printData.Item("DrDate")), "yyyy년 MM월 dd일") + util.SPACE(1) + SetInfo.CompTel + _
             util.SPACE(1) + util.SPACE(1)
-        ' Shows the page number against the total from PageCount(rowsPerPage).
-        aStr = aStr + printData.Item("Z100.Pt_No").ToString + "/" + page.ToString + "/페이지|" + PageCount(rowsPerPage).ToString + util.SPACE(1)
+        ' Shows the page number against the total from PageCount(rowsPerPage - 1), the lines per page.
+        aStr = aStr + printData.Item("Z100.Pt_No").ToString + "/" + page.ToString + "/페이지|" + PageCount(rowsPerPage - 1).ToString + util.SPACE(1)
         aStr = aStr + (printData.Item("Z1.Dept_Name") + util.SPACE(1) + "" + printData.Item("Z1.DrName").ToString + util.SPACE(15) + _
                      "" + printData.Item("Z100.Pt_Name"))
         x = ColX(0)
