@@ -22,7 +22,7 @@ Public Class fmChkPrtGyunjuk
     ''' instead.
     ''' </summary>
     Private LineH As Single  '줄높이 
-    Private BrushFont As Brush '폰트브러쉬 
+    Private BrushFont As Brush = Brushes.Black '폰트브러쉬 
     Private PenLine As Pen     '선색깔 
     Private drw As DataRow     '출력할 견적서 row
 
@@ -228,7 +228,7 @@ Public Class fmChkPrtGyunjuk
 
         Dim byts() As Byte
         Try
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
             byts = System.Text.Encoding.GetEncoding("EUC-KR").GetBytes(str)
 
             ' When the request exceeds the byte count, length is clamped to the whole string's
@@ -287,7 +287,7 @@ Public Class fmChkPrtGyunjuk
         PosX1 = LeftCell(8.0!)
         PosY1 = LeftCell(21.0!)
         TitleH = LeftCell(143)
-        kiho = 1
+        kiho = kiho + 1
 
         ''페이지 사이즈별 견적서 배경지 인쇄 
         Dim prt As MarginInfo
@@ -312,16 +312,22 @@ Public Class fmChkPrtGyunjuk
         ' line up with the paper.
         e.Graphics.TranslateTransform(-prt.Left, -prt.Top)
 
-        bmp = New Bitmap(My.Resources.blank300)
+        Using res As Bitmap = My.Resources.blank300
+            bmp = New Bitmap(res)
+        End Using
         bmp.SetResolution(300, 300)
         ' The blank sheet goes down first, and the form image is drawn over it 0.05 inch lower.
         e.Graphics.DrawImage(bmp, 1, 1)
+        bmp.Dispose()
 
         ttop = 5.0!
-        bmp = New Bitmap(My.Resources.gr_a4)
+        Using res As Bitmap = My.Resources.gr_a4
+            bmp = New Bitmap(res)
+        End Using
         bmp.SetResolution(300, 300)
 
         e.Graphics.DrawImage(bmp, 1.0!, ttop)
+        bmp.Dispose()
 
         '스탬프 
         If IO.File.Exists(MainUt.F도장파일().ToUpper) Then
@@ -330,6 +336,7 @@ Public Class fmChkPrtGyunjuk
             bmp = New Bitmap(MainUt.F도장파일())
             bmp.SetResolution(300, 300)
             e.Graphics.DrawImage(bmp, LeftCell(188), LeftCell(38) + ttop)
+            bmp.Dispose()
         End If
 
         '타이틀 위치보정 
@@ -558,7 +565,7 @@ Public Class fmChkPrtGyunjuk
         '용지일자: 2009-10-09  2 / 4 페이지 
         line = SPACE(1) + "용지일자: " + Format(CDate(col("PrtDate")), "yyyy-MM-dd") + SPACE(1)
         ' The counter reads page/last page, with the last page from LastPage over the Count key.
-        line = line + col("KupNo").ToString + SPACE(1) + "/" + SPACE(1) + page.ToString + "/" + LastPage(PageRows).ToString + SPACE(1)
+        line = line + col("KupNo").ToString + SPACE(1) + "/" + SPACE(1) + page.ToString + "/" + LastPage(PageRows - 1).ToString + SPACE(1)
         L = 4
         posY = TopPos(L)
         posX = LeftPos(140)
