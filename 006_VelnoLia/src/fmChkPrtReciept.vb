@@ -58,5 +58,6 @@ Public Class fmChkPrtReciept
             SetInfo.MiniMemo = fmMemo.tbMemo.Text
             SetInfo.MiniMemo2 = fmMemo.tbMemo2.Text
         End If
+        fmMemo.Dispose()
     End Sub
 End Class
