@@ -29,7 +29,7 @@ Public Class fmChkPrtRecieptWin
     ''' <summary>
     ''' bLine is the brush passed to every text call, and pLine is the pen Rectangle draws with.
     ''' </summary>
-    Private bLine As Brush
+    Private bLine As Brush = Brushes.Black
     Private pLine As Pen
 
     Private mData As DataRow
@@ -219,7 +219,7 @@ Public Class fmChkPrtRecieptWin
         Dim sText As String '잘라진 문자열을 담을 변수
         Try
             ' A length of 0 means "to the end". Start is a zero-based byte offset.
-            length = CInt(IIf(length = 0, StrLengthB(str) - Start + 1, length))
+            length = CInt(IIf(length = 0, StrLengthB(str) - Start, length))
             btText = System.Text.Encoding.GetEncoding("KS_C_5601-1987").GetBytes(str)
             If btText.Length < length Then length = StrLengthB(str)
             sText = ""
@@ -305,6 +305,7 @@ Public Class fmChkPrtRecieptWin
             ' covers the form at its physical size whatever the printer resolution.
             e3.SetResolution(300, 300)
             e.Graphics.DrawImage(e3, 1, 1)
+            e3.Dispose()
             If System.IO.File.Exists(MainUt.F도장파일()) Then
                 e3 = New Bitmap(MainUt.F도장파일())
                 e3.SetResolution(300, 300)
@@ -312,6 +313,7 @@ Public Class fmChkPrtRecieptWin
                 ' further right on the second copy.
                 e.Graphics.DrawImage(e3, Avg_Row(85), Avg_Row(35))
                 e.Graphics.DrawImage(e3, Avg_Row(85) + nRecLen, Avg_Row(35))
+                e3.Dispose()
             End If
 
             TxtPrint_ipwon(e.Graphics, nPageOffset)
@@ -329,11 +331,13 @@ Public Class fmChkPrtRecieptWin
             e3 = New Bitmap(My.Resources.Youngsu)
             e3.SetResolution(300, 300)
             e.Graphics.DrawImage(e3, 1, 1)
+            e3.Dispose()
             If System.IO.File.Exists(MainUt.F도장파일()) Then
                 e3 = New Bitmap(MainUt.F도장파일())
                 e3.SetResolution(300, 300)
                 e.Graphics.DrawImage(e3, Avg_Row(85), Avg_Row(35))
                 e.Graphics.DrawImage(e3, Avg_Row(85) + nRecLen, Avg_Row(35))
+                e3.Dispose()
             End If
 
             TxtPrint(e.Graphics, nPageOffset)
@@ -393,7 +397,7 @@ Public Class fmChkPrtRecieptWin
         mrStreamReader = New System.IO.StreamReader((PrtFile))
         Dim columns As String()
         Dim readText As String
-        Using oReader As System.IO.StreamReader = System.IO.File.OpenText(PrtFile)
+        Using oReader As System.IO.StreamReader = mrStreamReader
             ' Stops at the first line whose first field isn't 영수증; any later lines are ignored
             ' even if they match. Each line needs at least ten pipe-separated fields with numbers
             ' in fields 6 to 9, otherwise the indexing or CDec throws.
