@@ -50,6 +50,7 @@ Public Class fmChkPrtRecieptWin2
         If frmMemo.DialogResult = Windows.Forms.DialogResult.OK Then
             SetInfo.MiniMemo = frmMemo.tbMemo.Text
         End If
+        frmMemo.Dispose()
 
     End Sub
 End Class
