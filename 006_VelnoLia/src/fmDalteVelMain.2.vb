@@ -142,11 +142,11 @@ Partial Public Class fmDalteVelMain
             .Columns("JaegoVolume").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             ' Negative amounts show in parentheses with no minus sign, so -1500 appears as
             ' (1,500).
-            .Columns("dan").DefaultCellStyle.Format = "#,##0_-;(#,##0)"
-            .Columns("amt").DefaultCellStyle.Format = "#,##0_-;(#,##0)"
-            .Columns("dcAmt").DefaultCellStyle.Format = "#,##0_-;(#,##0)"
-            .Columns("noVatAmt").DefaultCellStyle.Format = "#,##0_-;(#,##0)"
-            .Columns("oneDayAmt").DefaultCellStyle.Format = "#,##0_-;(#,##0)"
+            .Columns("dan").DefaultCellStyle.Format = "#,##0 ;(#,##0)"
+            .Columns("amt").DefaultCellStyle.Format = "#,##0 ;(#,##0)"
+            .Columns("dcAmt").DefaultCellStyle.Format = "#,##0 ;(#,##0)"
+            .Columns("noVatAmt").DefaultCellStyle.Format = "#,##0 ;(#,##0)"
+            .Columns("oneDayAmt").DefaultCellStyle.Format = "#,##0 ;(#,##0)"
             .Columns("번호").Width = 40
             .Columns("gieEndDate").Width = 90
             .Columns("jaegoVolume").Width = 45
