@@ -493,7 +493,7 @@ Partial Public Class fmDalteVelMain
         ' Moves only when rows exist and the selection is not already on the last row.
         If canTotal() AndAlso (dgvJunpo.SelectedCells(0).RowIndex < dgvJunpo.Rows.Count - 1) Then
             dgvJunpo.Rows.Item(dgvJunpo.SelectedCells(0).RowIndex + 1).Cells("품명").Selected = True
-            ShowSelectedRow(dgvJunpo.SelectedCells(0).RowIndex + 1, True)
+            ShowSelectedRow(dgvJunpo.SelectedCells(0).RowIndex, True)
             ' Scrolls once the selection is more than MaxRowIdx rows below the first shown row.
             ' For example, with first row 0, MaxRowIdx 8 and selected row 9, 9 - 0 > 8, so the
             ' first shown row becomes 1.
@@ -514,7 +514,7 @@ Partial Public Class fmDalteVelMain
         ' row, the grid scrolls so that it becomes the first shown row.
         If canTotal() AndAlso (dgvJunpo.SelectedCells(0).RowIndex > 0) Then
             dgvJunpo.Rows.Item(dgvJunpo.SelectedCells(0).RowIndex - 1).Cells("품명").Selected = True
-            ShowSelectedRow(dgvJunpo.SelectedCells(0).RowIndex - 1, True)
+            ShowSelectedRow(dgvJunpo.SelectedCells(0).RowIndex, True)
             If dgvJunpo.FirstDisplayedScrollingRowIndex > dgvJunpo.SelectedCells(0).RowIndex Then
                 dgvJunpo.FirstDisplayedScrollingRowIndex = dgvJunpo.SelectedCells(0).RowIndex
             End If
