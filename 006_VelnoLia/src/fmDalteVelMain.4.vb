@@ -185,11 +185,11 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Integer division plus one. For example, 20 rows at 15 per page gives 20 \ 15 + 1 = 2, and 0
+    ''' Integer division plus one. For example, 20 rows at 15 per page gives (20 - 1) \ 15 + 1 = 2, and 0
     ''' rows gives 1, so the page label never shows 0.
     ''' </summary>
     Private Function GetPageCount(ByVal perPage As Int32, ByVal total As Int32) As Int32
-        GetPageCount = total \ perPage + 1
+        GetPageCount = (total - 1) \ perPage + 1
     End Function
 
     Private Function ItemPageCount() As Int32
@@ -211,29 +211,31 @@ Partial Public Class fmDalteVelMain
 
 #Region "표 subs"
 
+    Private ReadOnly lhBoldFont As New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+
     ''' <summary>
     ''' Called per cell during painting. The five amount and quantity columns are bolded by
     ''' comparing the cell's column index with each named column's index.
     ''' </summary>
     Private Sub dgvJunpo_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles dgvJunpo.CellFormatting
         If e.ColumnIndex = dgvJunpo.Rows(e.RowIndex).Cells("입금").ColumnIndex Then
-            e.CellStyle.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            e.CellStyle.Font = lhBoldFont
         End If
 
         If e.ColumnIndex = dgvJunpo.Rows(e.RowIndex).Cells("출금").ColumnIndex Then
-            e.CellStyle.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            e.CellStyle.Font = lhBoldFont
         End If
 
         If e.ColumnIndex = dgvJunpo.Rows(e.RowIndex).Cells("별합계").ColumnIndex Then
-            e.CellStyle.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            e.CellStyle.Font = lhBoldFont
         End If
 
         If e.ColumnIndex = dgvJunpo.Rows(e.RowIndex).Cells("합계").ColumnIndex Then
-            e.CellStyle.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            e.CellStyle.Font = lhBoldFont
         End If
 
         If e.ColumnIndex = dgvJunpo.Rows(e.RowIndex).Cells("수량").ColumnIndex Then
-            e.CellStyle.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            e.CellStyle.Font = lhBoldFont
         End If
 
         ' A row is marked when the last character of its 구분 text is ᆞ. The Length check keeps
@@ -327,7 +329,7 @@ Partial Public Class fmDalteVelMain
     bt5.MouseDown, bt6.MouseDown, bt7.MouseDown, bt8.MouseDown, bt9.MouseDown, btum5.MouseDown, _
         btum9.MouseDown, btum8.MouseDown, btum7.MouseDown, btum6.MouseDown, btum4.MouseDown, _
         btum3.MouseDown, btum2.MouseDown, btum1.MouseDown, btum0.MouseDown
-        tbItem.Text &= CType(sender, crystalButton).Name.Replace("bt", "").Replace("umbt", "")
+        tbItem.Text &= CType(sender, crystalButton).Name.Replace("btum", "").Replace("bt", "")
         SendKey("{enter}")
         InfoMessage = eMsg.공백
     End Sub
@@ -478,6 +480,7 @@ Partial Public Class fmDalteVelMain
             End If
             Me.Close()
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub btMinimize_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btMinimize.MouseDown
