@@ -70,9 +70,9 @@ Partial Public Class fmDalteVelMain
                     tbItem.ImeMode = Windows.Forms.ImeMode.Hangul
                     InfoMessage(, True) = eMsg.고객검색_상호
                 Case "상품검색"
-                    ' Reassigning the same caption keeps the mode where it is, while the colours,
-                    ' IME and prompt are reset to the sales setup.
-                    btMode.CaptionText = "상품검색"
+                    ' The caption returns to "판매모드" and the colours, IME and prompt are reset
+                    ' to the sales setup.
+                    btMode.CaptionText = "판매모드"
 
                     tbItem.BackColor = Color.White
                     btMode.ForeColor = Color.DarkGreen
@@ -468,9 +468,9 @@ Partial Public Class fmDalteVelMain
                 .Columns("단위").Width = 40
 
 
-                ' Showing the unit column takes the 규격 width off the name column once more. In the
-                ' example above, 432 becomes 332.
-                iWidth = iWidth - .Columns("규격").Width
+                ' Showing the unit column takes its width off the name column. In the
+                ' example above, 432 becomes 392.
+                iWidth = iWidth - .Columns("단위").Width
             End If
             .Columns("품명").Width = iWidth
 
@@ -482,11 +482,11 @@ Partial Public Class fmDalteVelMain
 
 
     ''' <summary>
-    ''' Nothing happens for an empty port name. a is passed ByVal, so when the port is already open
-    ''' the caller's port is closed and a new local SerialPort is configured, opened and given the
-    ''' handler in its place.
+    ''' Nothing happens for an empty port name. a is passed ByRef, so when the port is already open
+    ''' it is closed and the new SerialPort configured, opened and given the handler reaches the
+    ''' caller in its place.
     ''' </summary>
-    Private Sub Init_SerialPort(ByVal a As System.IO.Ports.SerialPort, ByVal Portname As String, ByVal ReadStart As Boolean)
+    Private Sub Init_SerialPort(ByRef a As System.IO.Ports.SerialPort, ByVal Portname As String, ByVal ReadStart As Boolean)
 
         ' 포트 이름이 있는 경우   
         If Portname.Length > 0 Then
