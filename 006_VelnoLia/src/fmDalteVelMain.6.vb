@@ -25,8 +25,11 @@ Partial Public Class fmDalteVelMain
 
         setText(indata)
 
-        ' Anything received after the first terminator is discarded, so a second scan already in
-        ' the buffer is lost.
+        ' Further scans already in the buffer are read the same way before it is cleared.
+        Dim rest() As String = sp.ReadExisting().Replace(vbLf, "").Split(CChar(vbCr))
+        For k As Integer = 0 To rest.Length - 2
+            setText(rest(k))
+        Next
         sp.DiscardInBuffer()
     End Sub
 
@@ -149,6 +152,7 @@ Partial Public Class fmDalteVelMain
             fn기본세팅()
 
         End If
+        dlg.Dispose()
     End Sub
 
 End Class
