@@ -278,8 +278,8 @@ Public Class fmILMain
     GlobalDeleteAtom(HK_Return)
     If SetInfo.UseDrawer Then
       Dim i As Int32 = UnregisterHotKey(Me.Handle, HK_Space)
-      GlobalDeleteAtom(HK_Space)
     End If
+    GlobalDeleteAtom(HK_Space)
     ' Disposing the icon removes it from the tray when the form closes.
     ntIcon.Dispose()
   End Sub
