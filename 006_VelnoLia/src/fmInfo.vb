@@ -59,8 +59,7 @@ Public Class fmInfo
 
         ' Takes the outer Size and removes border and caption space per style. For a
         ' FixedToolWindow of 750 by 460, ms_weigh is 744 and ms_heigh is 460 - 6 - 18 = 436.
-        ' FixedDialog and FixedToolWindow's sizable siblings not listed here match no case, so
-        ' both stay zero.
+        ' FixedDialog takes the client area size directly.
         Select Case FormBorderStyle
 
             Case System.Windows.Forms.FormBorderStyle.Sizable
@@ -93,20 +92,25 @@ Public Class fmInfo
                 ms_weigh = Size.Width - 10
                 ms_heigh = Size.Height - 10 - 26
 
+            Case System.Windows.Forms.FormBorderStyle.FixedDialog
+
+                ms_weigh = ClientSize.Width
+                ms_heigh = ClientSize.Height
+
         End Select
 
         ' Set Border 
-        Dim staytop As New System.Drawing.Bitmap(My.Resources.Resources.grayLT)
-        Dim staycenter As New System.Drawing.Bitmap(My.Resources.Resources.grayRT)
-        Dim staybottom As New System.Drawing.Bitmap(My.Resources.Resources.grayLB)
-        Dim staybottomcenter As New System.Drawing.Bitmap(My.Resources.Resources.grayRB)
+        Dim staytop As System.Drawing.Bitmap = My.Resources.Resources.grayLT
+        Dim staycenter As System.Drawing.Bitmap = My.Resources.Resources.grayRT
+        Dim staybottom As System.Drawing.Bitmap = My.Resources.Resources.grayLB
+        Dim staybottomcenter As System.Drawing.Bitmap = My.Resources.Resources.grayRB
 
 
-        Dim stay3D As New System.Drawing.Bitmap(My.Resources.Resources.grayL)
-        Dim staycenter3D As New System.Drawing.Bitmap(My.Resources.Resources.grayR)
-        Dim staytop3D As New System.Drawing.Bitmap(My.Resources.Resources.grayT)
-        Dim staybottom3D As New System.Drawing.Bitmap(My.Resources.Resources.grayB)
-        Dim staybody As New System.Drawing.Bitmap(My.Resources.Resources.grayBody)
+        Dim stay3D As System.Drawing.Bitmap = My.Resources.Resources.grayL
+        Dim staycenter3D As System.Drawing.Bitmap = My.Resources.Resources.grayR
+        Dim staytop3D As System.Drawing.Bitmap = My.Resources.Resources.grayT
+        Dim staybottom3D As System.Drawing.Bitmap = My.Resources.Resources.grayB
+        Dim staybody As System.Drawing.Bitmap = My.Resources.Resources.grayBody
 
         Dim Border_Left_Rec, Border_Left_Right, body_Rec As Rectangle
 
@@ -122,8 +126,7 @@ Public Class fmInfo
         Border_Left_Rec = New Rectangle(39, 0, ms_weigh - 65, 40)
         g.DrawImage(staytop3D, Border_Left_Rec)
 
-        ' The left edge height comes from Me.Height, not from ms_heigh like the right edge.
-        Border_Left_Rec = New Rectangle(0, 40, 40, Me.Height - 65)
+        Border_Left_Rec = New Rectangle(0, 40, 40, ms_heigh - 65)
         g.DrawImage(stay3D, Border_Left_Rec)
 
         Border_Left_Rec = New Rectangle(0, ms_heigh - 40, 40, 40)
@@ -141,7 +144,7 @@ Public Class fmInfo
         body_Rec = New Rectangle(39, 39, ms_weigh - 65, ms_heigh - 65)
         g.DrawImage(staybody, body_Rec)
 
-        ' The bitmaps are new copies of the resources, so each is disposed once drawing ends.
+        ' Each resource read returns a new bitmap, so each is disposed once drawing ends.
         staybody.Dispose()
         staytop.Dispose()
         staycenter.Dispose()
@@ -151,6 +154,7 @@ Public Class fmInfo
         staycenter3D.Dispose()
         staytop3D.Dispose()
         staybottom3D.Dispose()
+        g.Dispose()
 
     End Sub
 
