@@ -619,7 +619,7 @@ Partial Public Class fmInfoGurae
         Me.dtpDdate.Font = New System.Drawing.Font(Protection.StringDecoder.Decode(1058908), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.dtpDdate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpDdate.Location = New System.Drawing.Point(587, 85)
-        Me.dtpDdate.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
+        Me.dtpDdate.MaxDate = System.Windows.Forms.DateTimePicker.MaximumDateTime
         Me.dtpDdate.MinDate = New Date(2000, 1, 1, 0, 0, 0, 0)
         Me.dtpDdate.Name = Protection.StringDecoder.Decode(1058916)
         Me.dtpDdate.Size = New System.Drawing.Size(132, 22)
