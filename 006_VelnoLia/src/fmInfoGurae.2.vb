@@ -61,16 +61,16 @@ Partial Public Class fmInfoGurae
             kVec.Add(tbBankNo.Text, StringTable.GetString(1061338))  '은행계좌
             kVec.Add(tbBankMan.Text, StringTable.GetString(1061350))  '은행계좌소유주
 
-            ' Text that is not numeric, including blank, is stored as 0. CInt rounds to even, so
+            ' Text that is not numeric, including blank, is stored as 0. CLng rounds to even, so
             ' "12.5" is stored as 12 and "13.5" as 14.
             If IsNumeric(tbSinHan.Text) Then
-                kVec.Add(CInt(tbSinHan.Text), StringTable.GetString(1061360))  '신용한도액2
+                kVec.Add(CLng(tbSinHan.Text), StringTable.GetString(1061360))  '신용한도액2
             Else
                 kVec.Add(0, StringTable.GetString(1061372))  '신용한도액2
             End If
 
             If IsNumeric(tbSinHan2.Text) Then
-                kVec.Add(CInt(tbSinHan2.Text), StringTable.GetString(1061384))  '신용한도액
+                kVec.Add(CLng(tbSinHan2.Text), StringTable.GetString(1061384))  '신용한도액
             Else
                 kVec.Add(0, StringTable.GetString(1061396))  '신용한도액
             End If
@@ -160,7 +160,7 @@ Partial Public Class fmInfoGurae
             ' empty on entry, the user types a street and presses Enter, and the dialog opens.
             ' Cancelling leaves sForce true, so another Enter reopens the dialog.
             If sForce And tbJuso.Text <> "" Then
-                Dim fmz As New fmZip(tbJuso.Text.Trim)
+                Using fmz As New fmZip(tbJuso.Text.Trim)
                 fmz.ShowDialog()
                 If fmz.DialogResult = Windows.Forms.DialogResult.OK Then
                     ' Clearing tbJuso fires TextChanged, which sets sForce true, so the flag stays
@@ -176,6 +176,7 @@ Partial Public Class fmInfoGurae
                     ' Runs only after an address has been picked and written.
                     SendKey(StringTable.GetString(1061616))
                 End If
+                End Using
             Else
                 ' Reached when the flag is off or the field is empty. Clearing the flag here means
                 ' Enter does nothing until the field is emptied again.
@@ -190,7 +191,7 @@ Partial Public Class fmInfoGurae
     Private Sub getZip2()
         If (StringTable.Check(5420)) Then
             If fForce And tbJuso2.Text <> "" Then
-                Dim fmz As New fmZip(tbJuso2.Text.Trim)
+                Using fmz As New fmZip(tbJuso2.Text.Trim)
                 fmz.ShowDialog()
                 If fmz.DialogResult = Windows.Forms.DialogResult.OK Then
                     ' As in getZip1, emptying tbJuso2 re-arms fForce through its TextChanged
@@ -207,6 +208,7 @@ Partial Public Class fmInfoGurae
                     ' Like the call in getZip1, this runs only after a successful pick.
                     SendKey(StringTable.GetString(1061662))
                 End If
+                End Using
             Else
                 fForce = False
             End If
