@@ -25,6 +25,7 @@ Partial Public Class fmInfoGurae
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
+        ModeStr = Mode
 
     End Sub
 
@@ -160,8 +161,8 @@ Partial Public Class fmInfoGurae
             cboVat.SelectedIndex = IIf(IsDBNull(rowInfo("부가세포함여부")), 0, rowInfo("부가세포함여부"))
             ' Same 1-based mapping: a stored 일반거래처구분 of 3 selects the third cboKind item, index 2.
             cboKind.SelectedIndex = IIf(IsDBNull(rowInfo("일반거래처구분")), 0, rowInfo("일반거래처구분") - 1)
-            ' Only the null test decides the box: any non-null value, 0 included, checks it.
-            cbSpPrice.Checked = IIf(IIf(IsDBNull(rowInfo("특수거래처여부")), 0, 1) = 1, True, False)
+            ' A null flag leaves the box unchecked; otherwise any non-zero stored value checks it.
+            cbSpPrice.Checked = IIf(IIf(IsDBNull(rowInfo("특수거래처여부")), 0, rowInfo("특수거래처여부")) <> 0, True, False)
 
             ' View mode keeps the loaded data but leaves only the close button visible.
             If Me.ModeStr = "보기" Then
