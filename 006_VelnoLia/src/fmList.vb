@@ -80,7 +80,7 @@ Public Class fmList
     End Sub
 
     Private Sub dgvList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvList.KeyDown
-        If e.KeyCode = Keys.Return AndAlso dgvList.SelectedCells(0).RowIndex >= 0 Then
+        If e.KeyCode = Keys.Return AndAlso dgvList.SelectedCells.Count > 0 AndAlso dgvList.SelectedCells(0).RowIndex >= 0 Then
             ' Marking Enter handled keeps the grid from acting on the key while the dialog is
             ' being accepted.
             e.Handled = True
@@ -189,17 +189,17 @@ Public Class fmList
         End Select
 
 
-        ' Fresh bitmaps are built from the resources on every call and disposed at the end.
-        TImageGrayLT = New Bitmap(My.Resources.grayLT)
-        TImageGrayRT = New Bitmap(My.Resources.grayRT)
-        TImageGrayLB = New Bitmap(My.Resources.grayLB)
-        TImageGrayRB = New Bitmap(My.Resources.grayRB)
-        TImageGrayL = New Bitmap(My.Resources.grayL)
-        TImageGrayR = New Bitmap(My.Resources.grayR)
+        ' Each resource read returns a fresh bitmap, built on every call and disposed at the end.
+        TImageGrayLT = My.Resources.grayLT
+        TImageGrayRT = My.Resources.grayRT
+        TImageGrayLB = My.Resources.grayLB
+        TImageGrayRB = My.Resources.grayRB
+        TImageGrayL = My.Resources.grayL
+        TImageGrayR = My.Resources.grayR
 
-        TImageGrayT = New Bitmap(My.Resources.grayT)
-        TImageGrayB = New Bitmap(My.Resources.grayB)
-        TImageGrayBody = New Bitmap(My.Resources.grayBody)
+        TImageGrayT = My.Resources.grayT
+        TImageGrayB = My.Resources.grayB
+        TImageGrayBody = My.Resources.grayBody
 
         TGraphics.DrawImage(TImageGrayLT, New Rectangle(0, 0, 40, 40))
         ' With lWidth 974, the right corners start at x 934.
@@ -207,7 +207,7 @@ Public Class fmList
         ' The top strip starts at x 39, one pixel inside the left corner. With lWidth 974 it is
         ' 909 wide.
         TGraphics.DrawImage(TImageGrayT, New Rectangle(39, 0, lWidth - 65, 40))
-        TGraphics.DrawImage(TImageGrayL, New Rectangle(0, 40, 40, Me.Height - 65))
+        TGraphics.DrawImage(TImageGrayL, New Rectangle(0, 40, 40, lHeight - 65))
 
         TGraphics.DrawImage(TImageGrayLB, New Rectangle(0, lHeight - 40, 40, 40))
         TGraphics.DrawImage(TImageGrayR, New Rectangle(lWidth - 40, 40, 40, lHeight - 65))
@@ -225,6 +225,7 @@ Public Class fmList
         TImageGrayR.Dispose()
         TImageGrayT.Dispose()
         TImageGrayB.Dispose()
+        TGraphics.Dispose()
 
     End Sub
 
