@@ -502,8 +502,8 @@ Public Class fmListPanme이전거래
     ''' <summary>
     ''' Enables actions based on the selected sale's conSS value. The first group allows everything;
     ''' the second allows returns and printing but not conversion or card cancellation; any other
-    ''' value allows only printing. Only the second group touches card cancellation, so the other
-    ''' groups leave it as it was.
+    ''' value allows only printing. The first group sets card cancellation from the 카드승인연결
+    ''' setting, the second disables it, and any other value leaves it as it was.
     ''' </summary>
     Private Sub dgv상평_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvList.SelectionChanged
         If NOT_DBCONNECT Then Exit Sub
@@ -511,6 +511,7 @@ Public Class fmListPanme이전거래
         Dim selChar As String = dgvList.SelectedRows(0).Cells(conSS).Value
         Select Case selChar
             Case conO, conE, conS
+                bt신용승인취소.Enabled = cfg숫자("카드승인연결", "사용여부", "") >= 1
                 bt전체반품.Enabled = True
                 bt일부반품.Enabled = True
                 bt이전내역으로매출.Enabled = True
