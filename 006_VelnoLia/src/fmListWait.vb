@@ -234,7 +234,7 @@ Public Class fmListWait
             .Columns(SetInfo.SujuName & "SortNo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(SetInfo.SujuName & "State").Width = 95
             .Columns(SetInfo.SujuName & "Time").Width = 80
-            .Columns("SortNo").Width = 115
+            .Columns(SetInfo.SujuName & "SortNo").Width = 115
             .Columns(SetInfo.SujuName & "ClinicName").Width = 490
             .Columns(SetInfo.SujuName & "SangtaeInfo").Width = 155
         End With
