@@ -393,7 +393,7 @@ Public Class fmPay
     ''' </summary>
     Private Sub btBS_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btBS.MouseDown
         m포커스.Text = m포커스.Text.Substring(0, m포커스.Text.Length - 1)
-        m포커스.Text = Format(CDec(m포커스.Text), "###,###,###,##0")
+        If m포커스.Text <> "-" Then m포커스.Text = Format(CDec(m포커스.Text), "###,###,###,##0")
         m포커스.Focus()
         SendKey("+{END}")
     End Sub
@@ -456,7 +456,7 @@ Public Class fmPay
 
     ''' <summary>
     ''' With receipts on, cash takes the cash-receipt path and card the receipt path; with receipts
-    ''' off the button only clears the focused box.
+    ''' off the button takes the same path as the F6 key.
     ''' </summary>
     Private Sub bt영수증F6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt영수증F6.Click
         If util.cfg숫자(pos영수증출력, "", "") >= 1 Then
@@ -466,7 +466,7 @@ Public Class fmPay
                 bt영수증F6_Click()
             End If
         Else '영수증 출력안함
-            btCLS_MouseDown(sender, e)
+            bt영수증F8_Click()
         End If
 
     End Sub
