@@ -76,9 +76,11 @@ Public Class fmQuickRegItem
         carray.Add(New Decimal(1), "pkgea")
         carray.Add(New Decimal(0), "pkgpr")    '포장가
         carray.Add(New Decimal(0), "stockea")  '재고량
-        carray.Add(New Decimal(0), "outpr")    '판매가, 소비자가
-        ' tbOutPr must hold a number here; pLeave resets text it cannot convert to "0".
-        carray.Add(CDec(tbOutPr.Text), "vat")
+        ' Text in tbOutPr that cannot be converted is saved as 0, as pLeave would reset it.
+        Dim outPr As Decimal
+        If Not Decimal.TryParse(tbOutPr.Text, outPr) Then outPr = 0
+        carray.Add(outPr, "outpr")    '판매가, 소비자가
+        carray.Add(New Decimal(0), "vat")
         carray.Add(New Decimal(0), "dts1")
         carray.Add(New Decimal(0), "dts2")
         carray.Add(New Decimal(0), "maxstock")
@@ -128,7 +130,7 @@ Public Class fmQuickRegItem
         mStrItemname = ""
         tbGyu.Text = ""
         tbOutPr.Text = "0"
-        cbPartName.SelectedIndex = 0
+        If cbPartName.Items.Count > 0 Then cbPartName.SelectedIndex = 0
 
         Me.Text = "신속후 등록:" & mRegAfteredItemcode.ToString & " 번 품목"
     End Sub
