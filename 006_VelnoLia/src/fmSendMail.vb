@@ -7,8 +7,8 @@ Public Class fmSendMail
     ''' </summary>
     Dim strAttachFileName As String
     ''' <summary>
-    ''' HTML template holding the ##FromName## and ##body## placeholders; btSend_Click overwrites it
-    ''' with the filled-in text.
+    ''' HTML template holding the ##FromName## and ##body## placeholders; btSend_Click fills a copy
+    ''' of it on each press, so a send retried after a failure takes the edited fields.
     ''' </summary>
     Dim strMailBody As String
 
@@ -78,14 +78,17 @@ Public Class fmSendMail
         ' repainting until it returns.
         Me.Refresh()
 
-        strMailBody = strMailBody.Replace("##FromName##", tbNameFrom.Text)
+        Dim strBody As String = strMailBody.Replace("##FromName##", tbNameFrom.Text)
         ' The body is sent as HTML, so <BR> tags separate the greeting from the staff's message.
-        strMailBody = strMailBody.Replace("##body##", "<BR><BR>" + lblNameTo.Text + "님 첨부되어 있는 검진결과 파일을 확인해 주시길 바랍니다.<BR><BR>" + tbBody.Text)
+        strBody = strBody.Replace("##body##", "<BR><BR>" + lblNameTo.Text + "님 첨부되어 있는 검진결과 파일을 확인해 주시길 바랍니다.<BR><BR>" + tbBody.Text)
 
-        SendEmail(tbAddrFrom.Text.Trim, tbNameFrom.Text.Trim, tbAddrTo.Text.Trim, tbSubject.Text.Trim, strMailBody, strAttachFileName)
+        If Not SendEmail(tbAddrFrom.Text.Trim, tbNameFrom.Text.Trim, tbAddrTo.Text.Trim, tbSubject.Text.Trim, strBody, strAttachFileName) Then
+            PnSending.Visible = False
+            Exit Sub
+        End If
 
-        ' Sender details and the print choice are stored after SendEmail returns, whatever its
-        ' result, so the next Load restores them.
+        ' Sender details and the print choice are stored after a successful send, so the next
+        ' Load restores them.
         SetInfo.EmailFrom = tbAddrFrom.Text
         SetInfo.EmailFromName = tbNameFrom.Text
         SetInfo.EmailPrint = rbPrint.Checked
@@ -123,6 +126,8 @@ Public Class fmSendMail
 
         ' Mail always goes out under the fixed account's address with the staff-entered display
         ' name; ReplyTo below routes answers to the staff-entered address.
+        Dim smtpMail As SmtpClient = Nothing
+        Try
         objMail.Sender = New MailAddress(strToName, MailNameFrom)
         objMail.From = New MailAddress(strToName, MailNameFrom)
         objMail.To.Add(MailTo)
@@ -135,13 +140,12 @@ Public Class fmSendMail
         objMail.Priority = System.Net.Mail.MailPriority.High
         objMail.ReplyTo = New System.Net.Mail.MailAddress(MailFrom, MailNameFrom)
 
-        Dim smtpMail As New SmtpClient(strSmtpServer)
+        smtpMail = New SmtpClient(strSmtpServer)
         smtpMail.Credentials = New System.Net.NetworkCredential(strMailUserName, strMailPws)
         smtpMail.DeliveryMethod = SmtpDeliveryMethod.Network
 
         objMail.IsBodyHtml = True
 
-        Try
             smtpMail.Send(objMail)
             Return True
         Catch ex As Exception
@@ -152,6 +156,7 @@ Public Class fmSendMail
         Finally
             ' Disposing the message also releases the attachment's open file.
             objMail.Dispose()
+            If smtpMail IsNot Nothing Then smtpMail.Dispose()
         End Try
 
     End Function
