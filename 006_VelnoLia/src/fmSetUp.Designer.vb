@@ -302,7 +302,7 @@ Partial Class fmSetUp
         '
         Me.OpenFileDialog.FileName = "Data\drnet.mdb"
         Me.OpenFileDialog.Filter = "운영 MDB(*.mdb)|*.mdb|MS-SQL 설정파일(*.txt)|*.txt"
-        Me.OpenFileDialog.InitialDirectory = "Application.Startuppath"
+        Me.OpenFileDialog.InitialDirectory = System.Windows.Forms.Application.StartupPath
         Me.OpenFileDialog.RestoreDirectory = True
         Me.OpenFileDialog.Title = "운영 DB 설정"
         '
