@@ -181,6 +181,25 @@ Public Class fmSetUp
     End Sub
 
     Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click
+        If rbMSSQL.Checked Then
+            If bXdbConfirm = False Then
+                MessageBox.Show("연결확인을 해주세요", My.Application.Info.Title.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            SetInfo.Xdb = "MS-SQL"
+            SetInfo.XdbSource = tbHost.Text
+            SetInfo.Xdbpass = tbPass.Text
+            SetInfo.XdbDataBas = tbDb.Text
+            SetInfo.XdbId = tbUser.Text
+        Else
+            If bXdbDirSet = False Then
+                MessageBox.Show("데이터베이스 파일을 선택해주세요", My.Application.Info.Title.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            SetInfo.Xdb = "MDB"
+            SetInfo.XdbDir = lblXdbDir.Text
+        End If
+
         SetInfo.isSelectedMiniPrt = rbMiniPrt.Checked
         SetInfo.PrtDirect = rbPrtDirect.Checked
         ' When the placeholder is selected, the previously stored port is kept.
@@ -251,6 +270,8 @@ Public Class fmSetUp
 
         SetInfo.Round = rbRound.Checked
         SetInfo.UseDrawer = rbUseDrawer.Checked
+        SetInfo.DoVat = chkDoVat.Checked
+        SetInfo.PrtVat = chkPrtVat.Checked
         ' Setting DialogResult closes the form when it is shown modally.
         Me.DialogResult = DialogResult.OK
     End Sub
