@@ -2,7 +2,8 @@ Public Class fmVatWrite
 
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.tbVatItemName.Text = SetInfo.ItemNameVat
-        Me.tbVatBigo.Text = SetInfo.PosName & "원장"
+        Me.tbVatBigo.Text = SetInfo.VatBigo
+        If Me.tbVatBigo.Text.Trim.Length = 0 Then Me.tbVatBigo.Text = SetInfo.PosName & "원장"
         ' Codes map as 2 to blank, 1 to the first option and 0 to the second; any other value
         ' leaves the designer default, the first option, checked.
         Dim yongsu As Single = SetInfo.VatYongSu
