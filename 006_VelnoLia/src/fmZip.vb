@@ -70,7 +70,7 @@ Public Class fmZip
             conn.Open()
 
             Dim comm As OleDbCommand
-            Dim reader As OleDbDataReader
+            Dim reader As OleDbDataReader = Nothing
             Dim objTable As DataTable
 
             Try
@@ -131,6 +131,9 @@ Public Class fmZip
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString)
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                conn.Dispose()
             End Try
         End With
 
@@ -220,22 +223,22 @@ Public Class fmZip
 				nHeight = Me.Size.Height - 36
 		End Select
 
-		Dim imgLT As Bitmap = New Bitmap(My.Resources.grayLT)
-		Dim imgRT As Bitmap = New Bitmap(My.Resources.grayRT)
-		Dim imgLB As Bitmap = New Bitmap(My.Resources.grayLB)
-		Dim imgRB As Bitmap = New Bitmap(My.Resources.grayRB)
-		Dim imgL As Bitmap = New Bitmap(My.Resources.grayL)
-		Dim imgR As Bitmap = New Bitmap(My.Resources.grayR)
-		Dim imgT As Bitmap = New Bitmap(My.Resources.grayT)
-		Dim imgB As Bitmap = New Bitmap(My.Resources.grayB)
-		Dim imgBody As Bitmap = New Bitmap(My.Resources.grayBody)
+		Dim imgLT As Bitmap = My.Resources.grayLT
+		Dim imgRT As Bitmap = My.Resources.grayRT
+		Dim imgLB As Bitmap = My.Resources.grayLB
+		Dim imgRB As Bitmap = My.Resources.grayRB
+		Dim imgL As Bitmap = My.Resources.grayL
+		Dim imgR As Bitmap = My.Resources.grayR
+		Dim imgT As Bitmap = My.Resources.grayT
+		Dim imgB As Bitmap = My.Resources.grayB
+		Dim imgBody As Bitmap = My.Resources.grayBody
 
 		' Draws the four 40x40 corners, stretches the edge images between them, and then fills the
 		' inside with the body image.
 		objCanvas.DrawImage(imgLT, New Rectangle(0, 0, 40, 40))
 		objCanvas.DrawImage(imgRT, New Rectangle(nWidth - 40, 0, 40, 40))
 		objCanvas.DrawImage(imgT, New Rectangle(39, 0, nWidth - 65, 40))
-		objCanvas.DrawImage(imgL, New Rectangle(0, 40, 40, Me.Height - 65))
+		objCanvas.DrawImage(imgL, New Rectangle(0, 40, 40, nHeight - 65))
 
 		objCanvas.DrawImage(imgLB, New Rectangle(0, nHeight - 40, 40, 40))
 		objCanvas.DrawImage(imgR, New Rectangle(nWidth - 40, 40, 40, nHeight - 65))
@@ -255,6 +258,7 @@ Public Class fmZip
 		imgR.Dispose()
 		imgT.Dispose()
 		imgB.Dispose()
+		objCanvas.Dispose()
 
 
 	End Sub
