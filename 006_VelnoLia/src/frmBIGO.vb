@@ -102,7 +102,7 @@ Public Class frmBIGO
     Private Sub fp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyUp
         Me.Label1.Text += "u"
         If e.KeyValue = Keys.Enter Then
-            bt확인_Click(sender, e)
+            e.Handled = True
         End If
     End Sub
     Private Sub fp_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.DoubleClick
