@@ -7,6 +7,7 @@ Public Class frmDATAREAD
 
 		'Windows Form 디자이너에 필요한 호출입니다.
 		InitializeComponent()
+		Me.KeyPreview = True
 
 		'InitializeComponent() 호출 뒤에 초기화 코드를 추가하십시오.
 
