@@ -80,10 +80,10 @@ Partial Public Class frmDM
                     Exit Sub
                 End If
                 If rd미수금.Checked = True Then
-                    ssql = " exec SP_TEST1 1,  '" & util.cYY(pcq) & "'," & kind시작.Value & "," & kind끝.Value & ",'" & SEL & "','" & OR1
+                    ssql = " exec SP_TEST1 1,  '" & util.cYY(pcq) & "'," & kind시작.Value & "," & kind끝.Value & ",'" & SEL & "','" & OR1 & "'"
 
                 Else
-                    ssql = " exec SP_TEST1 2,  '" & util.cYY(pcq) & "'," & kind시작.Value & "," & kind끝.Value & ",'" & SEL & "','" & OR1
+                    ssql = " exec SP_TEST1 2,  '" & util.cYY(pcq) & "'," & kind시작.Value & "," & kind끝.Value & ",'" & SEL & "','" & OR1 & "'"
 
                 End If
             Else
@@ -94,11 +94,11 @@ Partial Public Class frmDM
                     End If
                     ssql = " SELECT  FROM tb계산서마스터 INNER JOIN tb거래처 ON tb계산서마스터.거래처코드=tb거래처.코드 INNER JOIN   tb거래내역 ON tb계산서마스터.전표번호=tb거래내역.전표번호 " & _
          " WHERE  (tb거래내역.일자>='" & util.YEAR4(pcn) & "') AND (tb거래내역.일자<='" & util.YEAR4(pco) & "') AND " & _
-         " (tb계산서마스터.종류 >= '" & kind시작.Value & "')  AND (tb계산서마스터.종류 <= '" & kind끝.Value & strExternalCond & "') " & _
+         " " & strExternalCond & " (tb계산서마스터.종류 >= '" & kind시작.Value & "')  AND (tb계산서마스터.종류 <= '" & kind끝.Value & "') " & _
          " GROUP BY " & SEL & " ORDER BY  " & OR1
                 Else
                     'rd거래처잔액
-                    ssql = " exec SP_TEST1 0, '" & util.cYY(pcq) & "'," & kind시작.Value & "," & kind끝.Value & ",'" & SEL & "'," & "'" & OR1
+                    ssql = " exec SP_TEST1 0, '" & util.cYY(pcq) & "'," & kind시작.Value & "," & kind끝.Value & ",'" & SEL & "'," & "'" & OR1 & "'"
 
                 End If
             End If
