@@ -31,8 +31,8 @@ Partial Public Class frmDM
 #Region "거래처조회 "
     Private Sub 거래검색_Click(sender As Object, e As EventArgs) Handles bt거래검색.Click
         Dim SQL As String
-        ' Both bounds come from the same picker value. The query below uses only pcn, as a lower
-        ' bound on 거래일자. The search stops when config.DemoCheck returns False.
+        ' Both bounds come from the same picker value. The query below uses pcn as the lower
+        ' bound and pco as the upper bound on 거래일자. The search stops when config.DemoCheck returns False.
         pcn = util.DTOC(Me.dt1.Value, False, 0) : pco = util.DTOC(Me.dt1.Value, False, 0)
         If config.DemoCheck(pcn, pco, pcp, pcq, True) = False Then Exit Sub
 
@@ -47,8 +47,8 @@ Partial Public Class frmDM
         SQL = "SELECT 거래번호" & _
                 ", NULLIF(파일구분,0) AS 파일구분 " & _
                 ",NULLIF(고객번호,0) AS 고객번호" & _
-                ",IIf(ISNULL(거래번호)=True,0,COUNT(거래번호)) AS COUNTs" & _
-                ",SUM(본문수량) as SUMs ,순,품명,NULLIF(거래처,0) AS 거래처,NULLIF(영업담당자,0) AS 영업담당자 " & _
+                ",IIf(ISNULL(거래번호)=True,0,1) AS COUNTs" & _
+                ",본문수량 as SUMs ,순,품명,NULLIF(거래처,0) AS 거래처,NULLIF(영업담당자,0) AS 영업담당자 " & _
                 ",NULLIF(계산서발행일자,0) AS 계산서발행일자,NULLIF(거래일자,0) AS 거래일자" & _
                 ",NULLIF(업태,0) AS 업태,NULLIF(종목,0) AS 종목,NULLIF(주문자,0) AS 주문자,NULLIF(사업자등록번호,0) AS 사업자등록번호" & _
                 ",NULLIF(출력구분,0) AS 출력구분,본문수량,발행건수 " & _
@@ -56,7 +56,7 @@ Partial Public Class frmDM
                 ",NULLIF(매출환매출액,0)AS 매출환매출액 " & _
                 ",NULLIF(입출금통장,0)AS 입출금통장" & _
                 ",계산서번호 " & SQL
-        SQL += " and 거래일자>= " & pcn & " "
+        SQL += " and 거래일자>= " & pcn & " and 거래일자<= " & pco & " "
 
         pci = New DataSet()
         Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
@@ -90,9 +90,9 @@ Partial Public Class frmDM
         ' with amounts 100, 200 and 300 give one grid row with count 3 and total 600. The text
         ' columns of that row keep the first row's values.
         For rowIndex = 0 To pck.Count - 1
-            customerNo = pck(rowIndex)("고객번호")          '고객
-            accountNo = pck(rowIndex)("거래처")             '거래처
-            amount = pck(rowIndex)("매출환매출액")          '금액
+            customerNo = If(IsDBNull(pck(rowIndex)("고객번호")), 0, pck(rowIndex)("고객번호"))          '고객
+            accountNo = If(IsDBNull(pck(rowIndex)("거래처")), 0, pck(rowIndex)("거래처"))             '거래처
+            amount = If(IsDBNull(pck(rowIndex)("매출환매출액")), 0D, pck(rowIndex)("매출환매출액"))          '금액
             receiptText = pck(rowIndex)("일괄영수")         '영수
             tradeNo = pck(rowIndex)(0)                      '거래번호
             invoiceNo = pck(rowIndex)("계산서번호")         '계산서번호
@@ -140,9 +140,9 @@ Partial Public Class frmDM
             If Fp거래S.Cells(srcRow, 0).Value = True Then       '선택
 
                 customerNo = CInt(Fp거래S.Cells(srcRow, 1).Value)
-                ' Column 1 of the summary grid is matched against the 거래처 column of the view.
+                ' Column 1 of the summary grid is matched against the 고객번호 column of the view.
                 ' Every view row that matches becomes one print-list row.
-                pck.RowFilter = "거래처=" & customerNo
+                pck.RowFilter = "고객번호=" & customerNo
                 For viewRow = 0 To pck.Count - 1
                     fpS.RowCount += 1  '자료의추가,
                     newRow = fpS.RowCount - 1  '추가된 행번호
@@ -150,7 +150,7 @@ Partial Public Class frmDM
                     ' Target columns are found by name through pdr.pos, not by fixed index. The 완결
                     ' flag starts as False for each added row.
                     fpS.Cells(newRow, pdr.pos("완결", True, True)).Value = False
-                    fpS.Cells(newRow, pdr.pos("전표번호", True, True)).Text = pck(viewRow)("전표")
+                    fpS.Cells(newRow, pdr.pos("전표번호", True, True)).Text = pck(viewRow)("거래번호")
                     fpS.Cells(newRow, pdr.pos("계산서번호", True, True)).Text = pck(viewRow)("순")
                     fpS.Cells(newRow, pdr.pos("품명", True, True)).Text = pck(viewRow)("품명")
                     fpS.Cells(newRow, pdr.pos("고객번호", True, True)).Text = util.TRA(pck(viewRow)("계산서번호"), config.xxPICEA, "", -1, -1)
@@ -209,6 +209,8 @@ Partial Public Class frmDM
                     ' The selected code is read from the first cell of the browser's returned
                     ' array.
                     code = browseResult(0, 0)
+                Else
+                    browser.Dispose()
                 End If
         End Select
 
@@ -311,11 +313,11 @@ Partial Public Class frmDM
                     End Select
                 End If
             Case Else
-                ' Reads the size from characters 1 to 5, the style from character 6, and the name
-                ' from character 7 onward. A stored default such as "거래처기본폰트,Arial,11,0" starts
+                ' Reads the size from characters 1 to 3, the style from character 4, and the name
+                ' from character 5 onward. A stored default such as "거래처기본폰트,Arial,11,0" starts
                 ' with letters, so Val gives 0. That fails the 8 to 36 check, and the font becomes
                 ' Arial 11 with style 0.
-                sizeText = util.SUBS(setting, 1, 5)
+                sizeText = util.SUBS(setting, 1, 3)
 
                 ' Any size outside 8 to 36 resets the size, style and name together, not just the
                 ' size.
@@ -325,9 +327,9 @@ Partial Public Class frmDM
                     If sizeText.Trim = "" Then sizeText = "11"
 
 
-                    styleText = util.SUBS(setting, 6, 1) : If styleText.Trim = "" Then styleText = "0"
+                    styleText = util.SUBS(setting, 4, 1) : If styleText.Trim = "" Then styleText = "0"
 
-                    fontName = util.SUBS(setting, 7, 10000000) : If fontName.Trim = "" Then fontName = "Arial"
+                    fontName = util.SUBS(setting, 5, 10000000) : If fontName.Trim = "" Then fontName = "Arial"
 
                 End If
                 Select Case WORK폰트
