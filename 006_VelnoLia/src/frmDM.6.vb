@@ -16,9 +16,10 @@ Partial Public Class frmDM
 
 		Dim i, c, ee As Integer
 		Dim fm As New frmPRINT
-		' The print form is registered in config.al독립폼 before any row is copied, so it is
-		' registered even when the export later stops with no rows.
-		config.al독립폼.Add(New Object() {fm, ""})
+		' The print form is registered in config.al독립폼 before any row is copied, and the entry
+		' is removed again when the export stops with no rows.
+		Dim reg As Object() = New Object() {fm, ""}
+		config.al독립폼.Add(reg)
 		ReDim fm.spFIELD(4, 2)
         ' One row per output column: the chosen column name in the first slot, the other two slots
         ' empty.
@@ -60,7 +61,7 @@ Partial Public Class frmDM
 		Next y
 		
 		' With nothing selected a SIGN message is shown and the print form is never displayed.
-		If fm.fpS.RowCount = 0 Then SIGN("??????", 2, "????", True, False, True) : Exit Sub
+		If fm.fpS.RowCount = 0 Then config.al독립폼.Remove(reg) : fm.Dispose() : SIGN("??????", 2, "????", True, False, True) : Exit Sub
 		fm.Show()
 		
 	End Sub
@@ -77,10 +78,10 @@ Partial Public Class frmDM
 				Dim sel As String : sel = "select * from "
 				For i As Integer = 0 To config.x외부거래처코드.Count - 1
 					' Each partner code is added as a table name followed by a comma and a space,
-					' and drLEFT then cuts the last character.
+					' and drLEFT then cuts the last two characters.
 					sel = sel & config.x외부거래처코드(i) & ", "
 				Next i
-				sel = drLEFT(sel, sel.Length - 1) & " "
+				sel = drLEFT(sel, sel.Length - 2) & " "
 				' The WHERE literal depends on config.XDB: MSSQL compares against a space-padded
 				' value, and other databases compare against a single space.
 				If config.XDB = "MSSQL" Then
