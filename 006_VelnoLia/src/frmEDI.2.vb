@@ -211,8 +211,10 @@ Partial Public Class frmEDI
         If CFG_IMAGE = "" Then CFG_IMAGE = CFG_KEY
 
         ckDT900파일열기.Checked = BooIF(SUBS(CFG_IMAGE, 1, 1) = "1", True, False)
+        ck입고가생략.Checked = BooIF(SUBS(CFG_IMAGE, 2, 1) = "1", True, False)
         ck전표날짜자동부여.Checked = BooIF(SUBS(CFG_IMAGE, 3, 1) = "1", True, False)
         ck전표번호자동부여.Checked = BooIF(SUBS(CFG_IMAGE, 4, 1) = "1", True, False)
+        ckSet처리.Checked = BooIF(SUBS(CFG_IMAGE, 5, 1) = "1", True, False)
 
         cb시작행.SelectedIndex = CInt(drVAL(SUBS(CFG_IMAGE, 6, 2), True))
         cb기본계정.SelectedIndex = CInt(drVAL(SUBS(CFG_IMAGE, 8, 2), True))
