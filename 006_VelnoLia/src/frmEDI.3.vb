@@ -29,6 +29,7 @@ Partial Public Class frmEDI
         ' One open connection is shared by 주요정보불러옴, ItemUT.ItemReadFast, ILUTIL.PriceConv and the
         ' VAT reads below, and both exit paths close it.
         con.Open()
+        Try
 
         cmd = con.CreateCommand
         ' These setup calls run before the sheet is touched, and 주요정보불러옴 receives the already open
@@ -503,7 +504,7 @@ Partial Public Class frmEDI
 
                     If 첫행여부 Then
                         첫행여부 = False
-                    ElseIf BIIDAY <> Bill_No OrElse BMIN <> CDbl(.Cells(RowCnt, ColInfo.pos("전표번호", True, True)).Text) OrElse ((Bill_No = 23 Or Bill_No = 19 Or Bill_No = 22) AndAlso ONo <> CDbl(.Cells(RowCnt, ColInfo.pos("수주번호", True, True)).Text)) Then
+                    ElseIf BIIDAY <> Bill_No OrElse BMIN <> util.drVAL(.Cells(RowCnt, ColInfo.pos("전표번호", True, True)).Text, True) OrElse ((Bill_No = 23 Or Bill_No = 19 Or Bill_No = 22) AndAlso ONo <> CDbl(.Cells(RowCnt, ColInfo.pos("수주번호", True, True)).Text)) Then
 
                         전표순번 += 1
                     End If
@@ -554,7 +555,7 @@ Partial Public Class frmEDI
                 If (pRptNomal Or ck단가변환.Checked) AndAlso .Cells(RowCnt, ColInfo.pos("단가변환", True, True)).Text.Trim = "" AndAlso PCode2 > 0 Then
 
 
-                    NowI_Code = CInt(.Cells(RowCnt, ColInfo.pos("구분코드", True, True)).Text)
+                    NowI_Code = CInt(util.drVAL(.Cells(RowCnt, ColInfo.pos("구분코드", True, True)).Text, True))
 
                     UnitCost = CDec(util.drVAL(.Cells(RowCnt, ColInfo.pos("수량", True, True)).Text, True))
                     수주단가_Pos = 0
@@ -594,11 +595,11 @@ Partial Public Class frmEDI
                     .Cells(RowCnt, ColInfo.pos("수주단가_Pos", True, True)).Text = util.TRA(수주단가_Pos, config.xxPICPR, "", -1, -1)
                     .Cells(RowCnt, ColInfo.pos("수주금액_Pos", True, True)).Text = util.TRA(수주금액_Pos, config.xxPICGUM, "", -1, -1)
                     .Cells(RowCnt, ColInfo.pos("부가세_Pos", True, True)).Text = util.TRA(부가세_Pos, config.xxPICGUM, "", -1, -1)
-                ElseIf ColInfo.pos("거래처전금액", False, False) = -1 AndAlso ColInfo.pos("거래처코드80", False, False) = -1 AndAlso .Cells(RowCnt, ColInfo.pos("거래처전금액", True, True)).Text.Trim = "" AndAlso PCode2 > 0 Then
+                ElseIf ColInfo.pos("거래처전금액", False, False) > -1 AndAlso ColInfo.pos("거래처코드80", False, False) > -1 AndAlso .Cells(RowCnt, ColInfo.pos("거래처전금액", True, True)).Text.Trim = "" AndAlso PCode2 > 0 Then
                     UnitCost = CDec(util.drVAL(.Cells(RowCnt, ColInfo.pos("수량", True, True)).Text, True))
                     수주단가_Pos = CDec(util.drVAL(.Cells(RowCnt, ColInfo.pos("수주단가_Pos", True, True)).Text, True))
                     수주금액_Pos = CDec(util.drVAL(.Cells(RowCnt, ColInfo.pos("수주금액_Pos", True, True)).Text, True))
-                    NowI_Code = CInt(.Cells(RowCnt, ColInfo.pos("구분코드", True, True)).Text)
+                    NowI_Code = CInt(util.drVAL(.Cells(RowCnt, ColInfo.pos("구분코드", True, True)).Text, True))
                     거래처No = CInt(.Cells(RowCnt, ColInfo.pos("수주단가_Pos", True, True)).Value)
 
 
@@ -653,6 +654,10 @@ Partial Public Class frmEDI
 
 
         단계1여부 = True
+        Finally
+            con.Close()
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+        End Try
     End Sub
 
 End Class
