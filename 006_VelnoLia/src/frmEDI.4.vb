@@ -100,7 +100,7 @@ Partial Public Class frmEDI
         Dim Query, QueryOrder As String
 
         If config.xJIGWON = KeyLock.key.decrypt(846) Or config.xJIGWON = KeyLock.key.decrypt(1164) Then
-            Query = "select * from cm외부전표 where 전송구분='%변환미확인%' order by NO"
+            Query = "select * from cm외부전표 where 전송구분 like '%변환미확인%' order by NO"
         Else
             Query = "select * from CM외부전표 where 1=2 order by NO"
         End If
@@ -238,6 +238,7 @@ Partial Public Class frmEDI
         Dim MentData() As Byte, MentData2() As Byte
         Dim Str As String : Dim DN As Decimal
         Dim DR As DataRow
+        Try
 
 
         For i As Integer = 0 To DT.Rows.Count - 1
@@ -299,10 +300,12 @@ Partial Public Class frmEDI
             DR = Nothing
         Next
 
-        ' The writer is closed before either file can be opened by another process, so all
-        ' buffered bytes reach disk.
-        BWsend.Close()
-        FRsend.Close()
+        Finally
+            ' The writer is closed before either file can be opened by another process, so all
+            ' buffered bytes reach disk.
+            BWsend.Close()
+            FRsend.Close()
+        End Try
 
 
 
@@ -316,6 +319,7 @@ Partial Public Class frmEDI
 
         FRsend = New System.IO.FileStream(KeyLock.key.decrypt(897), FileMode.Create)
         BWsend = New System.IO.BinaryWriter(FRsend)
+        Try
 
         For i As Integer = 0 To dt2.Rows.Count - 1
             DR = dt2.Rows(i)
@@ -329,8 +333,10 @@ Partial Public Class frmEDI
             DR = Nothing
         Next
 
-        BWsend.Close()
-        FRsend.Close()
+        Finally
+            BWsend.Close()
+            FRsend.Close()
+        End Try
 
         If ckDT900파일열기.Checked = True Then
             System.Diagnostics.Process.Start(KeyLock.key.decrypt(904), KeyLock.key.decrypt(905))
