@@ -34,9 +34,8 @@ Partial Public Class frmEDI
         ' Worked example: a total of 110000 divided by 1.1 and rounded to 0 decimals gives a
         ' supply amount of 100000. A total of 55000 gives 50000.
         nSuga = ROUND(drVAL(mySheet.Cells(nRow, pjj.pos("총금액", True, True)).Text, True) / 1.1, 0)
-        ' nBuga is the 부가세금액 cell value less nSuga. For example, a cell value of 110000 with nSuga
-        ' 100000 gives 10000.
-        nBuga = drVAL(mySheet.Cells(nRow, pjj.pos("부가세금액", True, True)).Text, True) - nSuga
+        ' nBuga is the 부가세금액 cell value. For example, a cell value of 10000 gives 10000.
+        nBuga = drVAL(mySheet.Cells(nRow, pjj.pos("부가세금액", True, True)).Text, True)
         ' bSuSum is never changed after this line, so Sa_Gubun below is always IntIF(False, 1, 0).
         bSuSum = False
         strKojuSaup = mySheet.Cells(nRow, pjj.pos("공급자사업자번호", True, True)).Text
@@ -109,8 +108,7 @@ Partial Public Class frmEDI
         dbCmd.Parameters("@bu").Value = nBuga
         dbCmd.Parameters("@tax").Value = 0
         dbCmd.Parameters("@su").Value = 0
-        ' Since nBuga was computed as the 부가세금액 cell minus nSuga, gum always equals that cell's
-        ' value. For example, 100000 + 10000 = 110000.
+        ' gum is nSuga plus the 부가세금액 cell value. For example, 100000 + 10000 = 110000.
         dbCmd.Parameters("@gum").Value = nSuga + nBuga
         dbCmd.Parameters("@ssu").Value = ""
         dbCmd.Parameters("@bbu").Value = ""
@@ -126,10 +124,11 @@ Partial Public Class frmEDI
               " @Joncode, @Jjuso, @name, @Gubun, @Mykey, @yyyy, @mm, @dd, @bigo, @Suryang, @Danga, @Gita" & _
               ", @gm, @bu, @tax, @su, @gum" & _
               ", @ssu, @bbu, @baekcode, @sa_cBara)"
-        ' A failed insert only shows the exception message. No exception leaves this method, so
-        ' the caller carries on as if the row succeeded.
+        ' A failed insert shows the exception message. No exception leaves this method; the
+        ' result is False when the insert fails.
         Try
             dbCmd.ExecuteNonQuery()
+            pla = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
