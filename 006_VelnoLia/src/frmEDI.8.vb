@@ -179,6 +179,8 @@ Partial Public Class frmEDI
             ' the caller gets only the Boolean.
             Dim s오류 As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1284698) & ex.Message
             Return False
+        Finally
+            cms.Dispose()
         End Try
 
         shX = Nothing
