@@ -56,10 +56,12 @@ Partial Public Class frmEDI
             nPOLNo = cmdPLC매출.ExecuteScalar
             If nPOLNo = 0 Then
                 tmp전번호 = "ERROR1"
+                tx.Rollback()
                 Return False
             End If
         Catch ex As Exception
             tmp전번호 = "ERROR2;" & ex.Message
+            tx.Rollback()
             Return False
         End Try
 
@@ -126,7 +128,7 @@ Partial Public Class frmEDI
             .Parameters("SERA").Value = nPOLNo
             ' ACPNO is the same sequence number, formatted by util.STRZERO with width 20.
             .Parameters("ACPNO").Value = util.STRZERO(nPOLNo, 20)
-            .Parameters("SHOSD").Value = "00000"
+            .Parameters("SHOSD").Value = "000"
             .Parameters("SHODM").Value = 380
             .Parameters("SHOSN").Value = "000"
             .Parameters("SHODN").Value = "000"
@@ -227,7 +229,7 @@ Partial Public Class frmEDI
             ' moment of sending.
             tmp년 = util.YEAR4(nDate)
             .Parameters("STIME").Value = util.STRT(tmp년, " ", "")
-            .Parameters("ETIME").Value = Format(Now, "YYYYMMDDhhmmss")
+            .Parameters("ETIME").Value = Format(Now, "yyyyMMddHHmmss")
             ' DANGA also carries the full total, while the three second-amount fields are zero.
             .Parameters("DANGA").Value = 수금금액 + 현금금액
             .Parameters("MEYN2").Value = 0
@@ -278,7 +280,7 @@ Partial Public Class frmEDI
                 ' AC01ACPN repeats the year string used for STIME.
                 nySet1 = util.STRT(util.YEAR4(nDate), " ", "")
                 .Parameters("AC01ACPN").Value = nySet1
-                .Parameters("AC01DESC").Value = util.drLEFT("내용,text;L30;0; ;0", 90)
+                .Parameters("AC01DESC").Value = util.drLEFT(sv외부.Cells(nRow, pjj.pos("내용,text;L30;0; ;0", True, True)).Text, 90)
                 .Parameters("AC01PUCD").Value = ""
                 ' The two PU amounts are sent empty; the net goes to AC01JEAM and the tax to
                 ' AC01SUAM.
