@@ -41,6 +41,7 @@ Partial Public Class frmEDI
                     Fp외부.Sheets.RemoveAt(ii)
                 Next
             Catch ex As Exception
+                Me.Cursor = Cursors.Arrow
                 MsgBox("파일 열기 에러 : " + ex.Message, MsgBoxStyle.Critical, "에러")
                 Exit Sub
             End Try
@@ -67,6 +68,8 @@ Partial Public Class frmEDI
             pjm = False
             phw = New Thread(AddressOf EDI수주입고처리)
             phw.Start()
+        Else
+            Me.Cursor = Cursors.Arrow
         End If
 #End If
     End Sub
@@ -96,7 +99,8 @@ Partial Public Class frmEDI
         sr.Close()
         If strOut.Count = 0 Then MsgBox("변환할 자료가 없습니다.") : Exit Sub
         Me.Cursor = Cursors.WaitCursor
-        ' Sizing the sheet to the kept line count replaces any earlier rows.
+        ' Clearing and then sizing the sheet to the kept line count replaces any earlier rows.
+        Fp외부.Sheets(0).RowCount = 0
         Fp외부.Sheets(0).RowCount = strOut.Count
         For i = 0 To strOut.Count - 1
             strR = Split(strOut.Item(i), "|")
@@ -119,7 +123,7 @@ Partial Public Class frmEDI
             ' unlisted label 10.
             Select Case strR(0)
                 Case "정상", "결품", "회수", "일반"
-                    pit = CInt(util.drVAL(strR(0), True))
+                    pit = 10
                 Case "반품"
                     pit = 4
                 Case "출고"
