@@ -18,7 +18,7 @@ Public Class frmEMAIL
     Public p문서명 As String
     Public pa첨부파일() As String
     Public ErrorMsg As String
-    Dim _pa파일첨부추가() As String
+    Dim _pa파일첨부추가(-1) As String
     Dim _Is성공 As String
     Dim _IS초기화 As Boolean 'Cob
     ' ENV설정이 없을 경우 기본 설정
@@ -249,11 +249,20 @@ Public Class frmEMAIL
                         End If
                     Next
                 End If
-                If Not ck사용자SMTP.Checked Then
-                    If Smtp송신(o메일, True) = False Then Return False
-                ElseIf Smtp송신_사용자(o메일, True) = False Then
-                    Return False
-                End If
+                Try
+                    If Not ck사용자SMTP.Checked Then
+                        If Smtp송신(o메일, True) = False Then
+                            o메일.Dispose()
+                            Return False
+                        End If
+                    ElseIf Smtp송신_사용자(o메일, True) = False Then
+                        o메일.Dispose()
+                        Return False
+                    End If
+                Catch
+                    o메일.Dispose()
+                    Throw
+                End Try
 
                 ' ### 전송건별 문서명만 추출후 로그발생 ############################################
                 Dim nn As String = STRT(p문서명, " ", "")
@@ -319,7 +328,7 @@ Public Class frmEMAIL
                 bl첨부 = PDF만들기(sv제목, True, pa첨부파일, "")
             End If
             For Each sv받는사람주소 As String In sv받는사람
-                Dim oObj As Object = CreateObject("CDOSYS.Message", "")
+                Dim oObj As Object = CreateObject("CDO.Message", "")
                 oObj.Subject = sv제목.Trim()
                 oObj.From = sv보내는사람
                 oObj.To = sv받는사람주소
@@ -613,12 +622,13 @@ Public Class frmEMAIL
     Private Sub ck사용자SMTP_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck사용자SMTP.CheckedChanged
         gb사용자SMTP.Visible = ck사용자SMTP.Checked
         gb파일첨부추가.Visible = ck사용자SMTP.Checked And rdPDF.Enabled
+        ck파일첨부1_CheckedChanged(sender, e)
     End Sub
 
     Private Sub ck파일첨부1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck파일첨부3.CheckedChanged, ck파일첨부2.CheckedChanged, ck파일첨부1.CheckedChanged
         If Not _IS초기화 Then Exit Sub
         ReDim _pa파일첨부추가(-1)
-        If gb파일첨부추가.Enabled Then
+        If ck사용자SMTP.Checked And rdPDF.Enabled Then
             If ck파일첨부1.Checked Then
                 If File.Exists(lb파일첨부추가경로1.Text) Then
                     arrStrADD(_pa파일첨부추가, lb파일첨부추가경로1.Text)
