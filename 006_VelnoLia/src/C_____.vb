@@ -45,7 +45,7 @@ Public Class C이미지양식
     Dim Font_digital07_5 As System.Drawing.Font '5mm
     Dim Font_digital07_6 As System.Drawing.Font '6mm
     Dim p기본높이 As Single
-    Dim 검정브러쉬 As Brush
+    Dim 검정브러쉬 As Brush = Brushes.Black
     Dim 검정브러쉬_용지설정용 As Pen
     Dim r거래명세서 As DataRow
     Dim p인쇄양식 As Bitmap
@@ -954,8 +954,8 @@ Public Class C이미지양식
     ''' </summary>
     Public Function StrMidB(ByVal str As String, ByVal Start As Integer, Optional ByVal length As Integer = 0) As String
         Try
-            ' A length of 0 means "to the end", computed as the byte count minus Start plus 1.
-            length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+            ' A length of 0 means "to the end", computed as the byte count minus Start.
+            length = IIf(length = 0, StrLengthB(str) - Start, length)
 
             Dim byLength() As Byte = System.Text.Encoding.GetEncoding("KS C 5601-1987").GetBytes(str)            ' 한글은 2byte
             ' A length beyond the byte count is clamped to the full count, so GetString is not

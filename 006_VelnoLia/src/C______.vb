@@ -55,7 +55,7 @@ Public Class C이미지거래표
 	''' </summary>
 	Dim PFONT1, PFONT2, PFONT3, PFONT4 As Font
 	Dim rate As Single
-	Dim bColor As Brush
+	Dim bColor As Brush = Brushes.Black
 	Dim myPen As Pen
 	Dim dr거래처 As DataRow
 	''' <summary>
@@ -910,7 +910,7 @@ Public Class C이미지거래표
 		Try
 			' A length of 0 means the rest of the string from Start. A length longer than the
 			' byte array falls back to the full byte count.
-			length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+			length = IIf(length = 0, StrLengthB(str) - Start, length)
 
 			Dim sbData() As Byte = System.Text.Encoding.GetEncoding("ks_c_5601-1987").GetBytes(str)
 			If sbData.Length < length Then

@@ -281,10 +281,10 @@ EXIT_Nasaup_check:
   'Length: 자를 바이트수, 생략하면 끝까지
   Public Function StrMidB(ByVal str As String, ByVal Start As Integer, Optional ByVal length As Integer = 0) As String
     Try
-      ' Start is a 0-based byte offset. Omitting length gives the total byte count - Start + 1,
+      ' Start is a 0-based byte offset. Omitting length gives the total byte count - Start,
       ' and the next check limits any length larger than the byte array to the total byte count.
-      ' For "가나" with Start 0 that is 5, which is limited to 4, so the whole string is returned.
-      length = IIf(length = 0, StrLengthB(str) - Start + 1, length)
+      ' For "가나" with Start 0 that is 4, so the whole string is returned.
+      length = IIf(length = 0, StrLengthB(str) - Start, length)
       Dim binStr As Byte() = System.Text.Encoding.GetEncoding("ks_c_5601-1987").GetBytes(str)
       If binStr.Length < length Then length = StrLengthB(str)
       Dim s As String = ""
