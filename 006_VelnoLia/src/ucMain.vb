@@ -80,20 +80,20 @@ Public Class ucMain
             End Select
 
 
-            ' Each bitmap is a copy of its resource image, and every copy is disposed at the end
-            ' of Draw.
-            Dim Bg_Main_LT As Bitmap = New Bitmap(My.Resources.bg_Main_LT)
-            Dim Bg_Main_RT As Bitmap = New Bitmap(My.Resources.Bg_Main_Rt)
-            Dim Bg_Main_Lb As Bitmap = New Bitmap(My.Resources.Bg_Main_Lb)
-            Dim Bg_Main_Rb As Bitmap = New Bitmap(My.Resources.Bg_Main_Rb)
-            Dim Bg_Main_L1 As Bitmap = New Bitmap(My.Resources.Bg_Main_L1)
-            Dim Bg_Main_R1 As Bitmap = New Bitmap(My.Resources.bg_Main_R1)
-            Dim Bg_Main_L2 As Bitmap = New Bitmap(My.Resources.Bg_Main_L2)
-            Dim Bg_Main_R2 As Bitmap = New Bitmap(My.Resources.bg_Main_R2)
-            Dim Bg_Main_T As Bitmap = New Bitmap(My.Resources.Bg_Main_T)
-            Dim Bg_Main_B As Bitmap = New Bitmap(My.Resources.Bg_Main_B)
-            Dim Bg_Main_Body1 As Bitmap = New Bitmap(My.Resources.Bg_Main_BodyDk)
-            Dim Bg_Main_Body2 As Bitmap = New Bitmap(My.Resources.Bg_Main_BodyLite)
+            ' Each resource read returns a new bitmap, and every one is disposed at the end of
+            ' Draw.
+            Dim Bg_Main_LT As Bitmap = My.Resources.bg_Main_LT
+            Dim Bg_Main_RT As Bitmap = My.Resources.Bg_Main_Rt
+            Dim Bg_Main_Lb As Bitmap = My.Resources.Bg_Main_Lb
+            Dim Bg_Main_Rb As Bitmap = My.Resources.Bg_Main_Rb
+            Dim Bg_Main_L1 As Bitmap = My.Resources.Bg_Main_L1
+            Dim Bg_Main_R1 As Bitmap = My.Resources.bg_Main_R1
+            Dim Bg_Main_L2 As Bitmap = My.Resources.Bg_Main_L2
+            Dim Bg_Main_R2 As Bitmap = My.Resources.bg_Main_R2
+            Dim Bg_Main_T As Bitmap = My.Resources.Bg_Main_T
+            Dim Bg_Main_B As Bitmap = My.Resources.Bg_Main_B
+            Dim Bg_Main_Body1 As Bitmap = My.Resources.Bg_Main_BodyDk
+            Dim Bg_Main_Body2 As Bitmap = My.Resources.Bg_Main_BodyLite
             ' Thickness in pixels of every frame edge and corner square; all band and edge
             ' positions are offset by it.
             Dim borderW As Integer = 27
@@ -145,6 +145,7 @@ Public Class ucMain
             Bg_Main_R2.Dispose()
             Bg_Main_T.Dispose()
             Bg_Main_B.Dispose()
+            gr.Dispose()
         End If
     End Sub
 

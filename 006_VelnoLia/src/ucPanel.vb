@@ -28,15 +28,15 @@ Public Class ucPanel
 
             Dim borderW As Integer = 8
 
-            Dim BG_GrayW_LT As Bitmap = New Bitmap(My.Resources.BG_GrayW_LT)
-            Dim BG_GrayW_RT As Bitmap = New Bitmap(My.Resources.BG_GrayW_RT)
-            Dim BG_GrayW_LB As Bitmap = New Bitmap(My.Resources.BG_GrayW_LB)
-            Dim BG_GrayW_RB As Bitmap = New Bitmap(My.Resources.BG_GrayW_RB)
-            Dim BG_GrayW_L As Bitmap = New Bitmap(My.Resources.BG_GrayW_L)
-            Dim BG_GrayW_R As Bitmap = New Bitmap(My.Resources.BG_GrayW_R)
-            Dim BG_GrayW_T As Bitmap = New Bitmap(My.Resources.BG_GrayW_T)
-            Dim BG_GrayW_B As Bitmap = New Bitmap(My.Resources.BG_GrayW_B)
-            Dim W_Body As Bitmap = New Bitmap(My.Resources.BG_W_Body)
+            Dim BG_GrayW_LT As Bitmap = My.Resources.BG_GrayW_LT
+            Dim BG_GrayW_RT As Bitmap = My.Resources.BG_GrayW_RT
+            Dim BG_GrayW_LB As Bitmap = My.Resources.BG_GrayW_LB
+            Dim BG_GrayW_RB As Bitmap = My.Resources.BG_GrayW_RB
+            Dim BG_GrayW_L As Bitmap = My.Resources.BG_GrayW_L
+            Dim BG_GrayW_R As Bitmap = My.Resources.BG_GrayW_R
+            Dim BG_GrayW_T As Bitmap = My.Resources.BG_GrayW_T
+            Dim BG_GrayW_B As Bitmap = My.Resources.BG_GrayW_B
+            Dim W_Body As Bitmap = My.Resources.BG_W_Body
 
 
             ' d is the side of each corner square and the thickness of every edge strip; all the
@@ -60,7 +60,7 @@ Public Class ucPanel
             'Body
             gr.DrawImage(W_Body, New Rectangle(d, d, Me.Width - d * 2, Me.Height - d * 2))
 
-            ' Each bitmap copy is released once drawing is done.
+            ' Each resource read returns a new bitmap; each is released once drawing is done.
             W_Body.Dispose()
 
             BG_GrayW_LT.Dispose()
@@ -72,6 +72,7 @@ Public Class ucPanel
             BG_GrayW_L.Dispose()
             BG_GrayW_R.Dispose()
             BG_GrayW_B.Dispose()
+            gr.Dispose()
         End If
 
 

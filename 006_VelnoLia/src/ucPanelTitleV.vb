@@ -138,203 +138,203 @@ Public Class ucPanelTitleV
         Select Case m_enumbackcolor
             Case eBkColor.Main_Green
                 Label1.BackColor = Color.FromArgb(178, 251, 106)
-                ' New Bitmap copies the resource image; every copy made here is disposed once
+                ' Each resource read returns a new bitmap; every one read here is disposed once
                 ' drawing ends.
-                mLT = New Bitmap(My.Resources.BG_CtlMainG_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlMainG_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMainG_L)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMainG_R)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMainG_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMainG_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMainG_LT
+                mRT = My.Resources.BG_CtlMainG_RT
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMainG_L
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMainG_R
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMainG_T
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMainG_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
             Case eBkColor.Main_Yellow
                 Label1.BackColor = Color.FromArgb(253, 226, 97)
-                mLT = New Bitmap(My.Resources.BG_CtlMainY_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlMainY_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMainY_L)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMainY_R)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMainY_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMainY_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMainY_LT
+                mRT = My.Resources.BG_CtlMainY_RT
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMainY_L
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMainY_R
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMainY_T
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMainY_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
             Case eBkColor.Main_White
                 ' Alpha 255 with all channels at 255 gives an opaque white label background for
                 ' both white themes.
                 Label1.BackColor = Color.FromArgb(255, 255, 255, 255)
-                mLT = New Bitmap(My.Resources.BG_CtlMain_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlMain_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMain_L)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMain_R)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMain_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMain_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMain_LT
+                mRT = My.Resources.BG_CtlMain_RT
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMain_L
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMain_R
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMain_T
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMain_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
             ' Differs from Main_White only in the top corners, the title-side edges and the top
             ' strip, which use the second set of pieces.
             Case eBkColor.Main_White2
                 Label1.BackColor = Color.FromArgb(255, 255, 255, 255)
-                mLT = New Bitmap(My.Resources.BG_CtlMain_LT2)
-                mRT = New Bitmap(My.Resources.BG_CtlMain_RT2)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMain_L2)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMain_R2)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMain_T2)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMain_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMain_LT2
+                mRT = My.Resources.BG_CtlMain_RT2
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMain_L2
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMain_R2
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMain_T2
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMain_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
             Case eBkColor.Main_Blue
                 Label1.BackColor = Color.FromArgb(88, 205, 253)
-                mLT = New Bitmap(My.Resources.BG_CtlMainB_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlMainB_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMainB_L)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMainB_R)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMainB_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMainB_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMainB_LT
+                mRT = My.Resources.BG_CtlMainB_RT
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMainB_L
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMainB_R
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMainB_T
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMainB_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
             Case eBkColor.Main_LiteJaju
                 Label1.BackColor = Color.FromArgb(252, 97, 214)
-                mLT = New Bitmap(My.Resources.BG_CtlMainJ_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlMainJ_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMainJ_L)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMainJ_R)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMainJ_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMainJ_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMainJ_LT
+                mRT = My.Resources.BG_CtlMainJ_RT
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMainJ_L
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMainJ_R
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMainJ_T
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMainJ_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
             Case eBkColor.Main_LiteRed
                 Label1.BackColor = Color.FromArgb(255, 209, 128)
-                mLT = New Bitmap(My.Resources.BG_CtlMainR_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlMainR_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMainR_L)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMainR_R)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMainR_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMainR_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMainR_LT
+                mRT = My.Resources.BG_CtlMainR_RT
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMainR_L
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMainR_R
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMainR_T
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMainR_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
 
             Case eBkColor.Sub_Green
                 ' Sub themes use a larger inset. With the default TitleHeight of 30 the label
                 ' becomes 30 - 14 * 1.5 = 9 pixels high, instead of 30 - 10 * 1.5 = 15.
                 BoundValue = 14
                 Label1.BackColor = Color.FromArgb(120, 252, 114)
-                mLT = New Bitmap(My.Resources.BG_CtlSubG_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlSubG_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlSub_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlSub_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlSubG_L)
-                mL = New Bitmap(My.Resources.BG_CtlSub_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlSubG_R)
-                mR = New Bitmap(My.Resources.BG_CtlSub_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlSubG_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlSub_B)
-                mBody = New Bitmap(My.Resources.BG_CtlSubG_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlSub_Body)
+                mLT = My.Resources.BG_CtlSubG_LT
+                mRT = My.Resources.BG_CtlSubG_RT
+                mLB = My.Resources.BG_CtlSub_LB
+                mRB = My.Resources.BG_CtlSub_RB
+                mLEFT = My.Resources.BG_CtlSubG_L
+                mL = My.Resources.BG_CtlSub_L
+                mRIGHT = My.Resources.BG_CtlSubG_R
+                mR = My.Resources.BG_CtlSub_R
+                mTOP = My.Resources.BG_CtlSubG_T
+                mButtom = My.Resources.BG_CtlSub_B
+                mBody = My.Resources.BG_CtlSubG_Body
+                mBodyLite = My.Resources.BG_CtlSub_Body
             Case eBkColor.Sub_Blue
                 BoundValue = 14
                 Label1.BackColor = Color.FromArgb(114, 204, 252)
-                mLT = New Bitmap(My.Resources.BG_CtlSubB_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlSubB_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlSub_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlSub_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlSubB_L)
-                mL = New Bitmap(My.Resources.BG_CtlSub_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlSubB_R)
-                mR = New Bitmap(My.Resources.BG_CtlSub_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlSubB_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlSub_B)
-                mBody = New Bitmap(My.Resources.BG_CtlSubB_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlSub_Body)
+                mLT = My.Resources.BG_CtlSubB_LT
+                mRT = My.Resources.BG_CtlSubB_RT
+                mLB = My.Resources.BG_CtlSub_LB
+                mRB = My.Resources.BG_CtlSub_RB
+                mLEFT = My.Resources.BG_CtlSubB_L
+                mL = My.Resources.BG_CtlSub_L
+                mRIGHT = My.Resources.BG_CtlSubB_R
+                mR = My.Resources.BG_CtlSub_R
+                mTOP = My.Resources.BG_CtlSubB_T
+                mButtom = My.Resources.BG_CtlSub_B
+                mBody = My.Resources.BG_CtlSubB_Body
+                mBodyLite = My.Resources.BG_CtlSub_Body
             Case eBkColor.Sub_Pink
                 BoundValue = 14
                 Label1.BackColor = Color.FromArgb(255, 128, 239)
-                mLT = New Bitmap(My.Resources.BG_CtlSubP_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlSubP_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlSub_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlSub_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlSubP_L)
-                mL = New Bitmap(My.Resources.BG_CtlSub_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlSubP_R)
-                mR = New Bitmap(My.Resources.BG_CtlSub_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlSubP_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlSub_B)
-                mBody = New Bitmap(My.Resources.BG_CtlSubP_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlSub_Body)
+                mLT = My.Resources.BG_CtlSubP_LT
+                mRT = My.Resources.BG_CtlSubP_RT
+                mLB = My.Resources.BG_CtlSub_LB
+                mRB = My.Resources.BG_CtlSub_RB
+                mLEFT = My.Resources.BG_CtlSubP_L
+                mL = My.Resources.BG_CtlSub_L
+                mRIGHT = My.Resources.BG_CtlSubP_R
+                mR = My.Resources.BG_CtlSub_R
+                mTOP = My.Resources.BG_CtlSubP_T
+                mButtom = My.Resources.BG_CtlSub_B
+                mBody = My.Resources.BG_CtlSubP_Body
+                mBodyLite = My.Resources.BG_CtlSub_Body
             Case eBkColor.Sub_Yellow
                 BoundValue = 14
                 Label1.BackColor = Color.FromArgb(252, 247, 114)
-                mLT = New Bitmap(My.Resources.BG_CtlSubY_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlSubY_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlSub_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlSub_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlSubY_L)
-                mL = New Bitmap(My.Resources.BG_CtlSub_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlSubY_R)
-                mR = New Bitmap(My.Resources.BG_CtlSub_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlSubY_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlSub_B)
-                mBody = New Bitmap(My.Resources.BG_CtlSubY_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlSub_Body)
+                mLT = My.Resources.BG_CtlSubY_LT
+                mRT = My.Resources.BG_CtlSubY_RT
+                mLB = My.Resources.BG_CtlSub_LB
+                mRB = My.Resources.BG_CtlSub_RB
+                mLEFT = My.Resources.BG_CtlSubY_L
+                mL = My.Resources.BG_CtlSub_L
+                mRIGHT = My.Resources.BG_CtlSubY_R
+                mR = My.Resources.BG_CtlSub_R
+                mTOP = My.Resources.BG_CtlSubY_T
+                mButtom = My.Resources.BG_CtlSub_B
+                mBody = My.Resources.BG_CtlSubY_Body
+                mBodyLite = My.Resources.BG_CtlSub_Body
             Case eBkColor.Sub_Gray
                 BoundValue = 14
                 Label1.BackColor = Color.FromArgb(212, 211, 211)
-                mLT = New Bitmap(My.Resources.BG_CtlSubGR_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlSubGR_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlSub_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlSub_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlSubGR_L)
-                mL = New Bitmap(My.Resources.BG_CtlSub_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlSubGR_R)
-                mR = New Bitmap(My.Resources.BG_CtlSub_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlSubGR_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlSub_B)
-                mBody = New Bitmap(My.Resources.BG_CtlSubGR_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlSub_Body)
+                mLT = My.Resources.BG_CtlSubGR_LT
+                mRT = My.Resources.BG_CtlSubGR_RT
+                mLB = My.Resources.BG_CtlSub_LB
+                mRB = My.Resources.BG_CtlSub_RB
+                mLEFT = My.Resources.BG_CtlSubGR_L
+                mL = My.Resources.BG_CtlSub_L
+                mRIGHT = My.Resources.BG_CtlSubGR_R
+                mR = My.Resources.BG_CtlSub_R
+                mTOP = My.Resources.BG_CtlSubGR_T
+                mButtom = My.Resources.BG_CtlSub_B
+                mBody = My.Resources.BG_CtlSubGR_Body
+                mBodyLite = My.Resources.BG_CtlSub_Body
             ' Reached by Green, Yellow, Blue and Pink, and by any value outside the enum. Every
             ' image variable must be set here too, because the drawing and Dispose calls below use
             ' all twelve.
             Case Else
                 Label1.BackColor = Color.FromArgb(252, 97, 214)
-                mLT = New Bitmap(My.Resources.BG_CtlMainJ_LT)
-                mRT = New Bitmap(My.Resources.BG_CtlMainJ_RT)
-                mLB = New Bitmap(My.Resources.BG_CtlMain_LB)
-                mRB = New Bitmap(My.Resources.BG_CtlMain_RB)
-                mLEFT = New Bitmap(My.Resources.BG_CtlMainJ_L)
-                mL = New Bitmap(My.Resources.BG_CtlMain_L)
-                mRIGHT = New Bitmap(My.Resources.BG_CtlMainJ_R)
-                mR = New Bitmap(My.Resources.BG_CtlMain_R)
-                mTOP = New Bitmap(My.Resources.BG_CtlMainJ_T)
-                mButtom = New Bitmap(My.Resources.BG_CtlMain_B)
-                mBody = New Bitmap(My.Resources.BG_CtlMainJ_Body)
-                mBodyLite = New Bitmap(My.Resources.BG_CtlMain_Body)
+                mLT = My.Resources.BG_CtlMainJ_LT
+                mRT = My.Resources.BG_CtlMainJ_RT
+                mLB = My.Resources.BG_CtlMain_LB
+                mRB = My.Resources.BG_CtlMain_RB
+                mLEFT = My.Resources.BG_CtlMainJ_L
+                mL = My.Resources.BG_CtlMain_L
+                mRIGHT = My.Resources.BG_CtlMainJ_R
+                mR = My.Resources.BG_CtlMain_R
+                mTOP = My.Resources.BG_CtlMainJ_T
+                mButtom = My.Resources.BG_CtlMain_B
+                mBody = My.Resources.BG_CtlMainJ_Body
+                mBodyLite = My.Resources.BG_CtlMain_Body
 
         End Select
 
@@ -386,8 +386,8 @@ Public Class ucPanelTitleV
         mRC = New Rectangle(Me.Width - mBorder, Me.Height - mBorder, mBorder, mBorder)
         mG.DrawImage(mRB, mRC)
 
-        ' All twelve images are disposed once drawn, so each call allocates and frees its own
-        ' copies.
+        ' All twelve images and the Graphics are disposed once drawn, so each call allocates and
+        ' frees its own.
         mBody.Dispose()
         mBodyLite.Dispose()
         mLT.Dispose()
@@ -400,6 +400,7 @@ Public Class ucPanelTitleV
         mRIGHT.Dispose()
         mR.Dispose()
         mButtom.Dispose()
+        mG.Dispose()
         ' The label is placed at (BoundValue, BoundValue), inset by BoundValue on both sides, with
         ' a height of TitleHeight - 1.5 * BoundValue rounded by CInt. For a 150-wide control with
         ' a Main theme and TitleHeight 30 this gives bounds (10, 10, 130, 15), replacing the
