@@ -265,9 +265,8 @@ Partial Public Class XBROW
 
             Dim command As New OleDbCommand(sql, connection)
             ' ExecuteScalar returns the first column of the first row. With no row, the result
-            ' is Nothing and the no-image message appears. A DBNull value fails the CType cast
-            ' and lands in the catch.
-            Dim bitmapImage As Byte() = CType(command.ExecuteScalar, Byte())
+            ' is Nothing and the no-image message appears; a DBNull value gives Nothing too.
+            Dim bitmapImage As Byte() = TryCast(command.ExecuteScalar, Byte())
 
             Dim result As Image = Nothing
 

@@ -485,11 +485,11 @@ Partial Public Class XVATedit
     End Sub
 
     ''' <summary>
-    ''' Only non-TextBox editors are recoloured and given the fixed cursor mode. They are treated as
-    ''' GeneralEditor.
+    ''' Only general editors are recoloured and given the fixed cursor mode; other editors keep their
+    ''' default look.
     ''' </summary>
     Private Sub Fp수정1_EditModeOn(ByVal sender As Object, ByVal e As EventArgs) Handles Fp수정1.EditModeOn
-        If Fp수정1.EditingControl.ToString <> "System.Windows.Forms.TextBox" Then
+        If TypeOf Fp수정1.EditingControl Is GeneralEditor Then
             With CType(Fp수정1.EditingControl, GeneralEditor)
                 .BackColor = System.Drawing.Color.GreenYellow
                 .EditModeCursorPosition = CType(4, FarPoint.Win.EditModeCursorPosition)

@@ -61,6 +61,10 @@ Partial Public Class fmDalteVelMain
         Dim indata As String = sp.ReadTo(vbCr)
         If indata.Length > 0 Then indata = indata.Substring(1)
         setText(indata)
+        Dim rest() As String = sp.ReadExisting().Replace(vbLf, "").Split(CChar(vbCr))
+        For k As Integer = 0 To rest.Length - 2
+            If rest(k).Length > 0 Then setText(rest(k).Substring(1))
+        Next
         sp.DiscardInBuffer()
     End Sub
 

@@ -524,6 +524,7 @@ Public Class frm복수공급자등록선택
                     ' bytes.
                     ReDim imgbi(fs.Length - 1) '바이너리 배열 변수는 이미지 파일을 바이너리형태로 변환한 값이 -1되어 정의 되어 있음
                     fs.Read(imgbi, 0, fs.Length) 'fs로 읽은 파일을 imgbi배열에 읽어들임
+                    reader.Close()
 
                 Else
                     MsgBox("선택한 이미지파일이 없습니다.")
@@ -540,7 +541,7 @@ Public Class frm복수공급자등록선택
             Dim str저장명령 As String
 
             Try
-                Dim cn As New OleDbConnection(ConnStr)
+                Using cn As New OleDbConnection(ConnStr)
                 cn.Open()
                 Dim cmd As OleDbCommand = cn.CreateCommand
                 Dim da As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM images WHERE NUMS = ?", cn)
@@ -564,6 +565,7 @@ Public Class frm복수공급자등록선택
 
                 cmd.ExecuteNonQuery()
                 cn.Close()
+                End Using
 
             Catch ex As Exception
                 MsgBox("DB 변환 실패")

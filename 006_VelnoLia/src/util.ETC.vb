@@ -74,6 +74,7 @@ Partial Module util
                     Dim sr As New System.IO.StreamReader(fs)
                     ReDim tmpBlob(fs.Length - 1)
                     fs.Read(tmpBlob, 0, fs.Length)
+                    sr.Close()
 
                 Else
                     is캡쳐화면전송 = False
