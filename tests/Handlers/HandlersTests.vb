@@ -372,4 +372,75 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The mail screen opened with an attachment loads and tells how the attachment goes out (here, with the
+    ''' standard mail settings, as a separate file), instead of failing on the list of extra attachments.
+    ''' </summary>
+    <Fact>
+    Public Sub frmEMAIL_첨부파일이_있으면_화면이_열린다()
+        Dim f As New frmEMAIL With {.pa첨부파일 = {"견적서.jpg"}, .p문서명 = "견적서"}
+        Try
+            Raise(f, "OnLoad", EventArgs.Empty)
+            Assert.Equal("1건 은 모두 개별 파일로 전송됩니다.", f.lb첨부파일안내.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' frmDM: confirming the print targets copies the slips of each checked customer (the summary grid holds the
+    ''' customer number) from the searched slips into the print list, the slip number included.
+    ''' </summary>
+    <Fact>
+    Public Sub frmDM_인쇄대상확인은_고른_고객의_전표를_옮긴다()
+        Dim f As New frmDM("")
+        Try
+            ' The searched slips as the search leaves them: customer 5's slip on account 7, customer 6's slip.
+            Dim t As New DataTable("전표")
+            t.Columns.Add("거래번호") : t.Columns.Add("고객번호", GetType(Integer)) : t.Columns.Add("순") : t.Columns.Add("품명")
+            t.Columns.Add("거래처", GetType(Integer)) : t.Columns.Add("영업담당자") : t.Columns.Add("계산서발행일자") : t.Columns.Add("계산서번호")
+            t.Rows.Add("1001", 5, "1", "복사용지", 7, "2", "20240105", "11")
+            t.Rows.Add("1002", 6, "1", "토너", 5, "2", "20240105", "12")
+            SetField(f, "pck", New DataView(t))
+            ' The print list's columns as pos looks them up.
+            Dim cols = {"완결", "전표번호", "계산서번호", "품명", "고객번호", "거래처", "영업담당자", "계산서발행일자", "사업자등록번호", "직인", "출력구분"}
+            Dim fl(cols.Length - 1, 2) As String
+            For i = 0 To cols.Length - 1 : fl(i, 0) = cols(i) : fl(i, 1) = "" : fl(i, 2) = "" : Next
+            SetField(f, "pdr", New fp유틸(f.fp) With {.spFIELD = fl})
+            f.fpS.ColumnCount = cols.Length
+            ' Customer 5 is checked in the summary grid.
+            f.Fp거래S.RowCount = 1
+            f.Fp거래S.Cells(0, 0).Value = True
+            f.Fp거래S.Cells(0, 1).Text = "5"
+            Raise(f.bt인쇄대상확인, "OnClick", EventArgs.Empty)
+            Assert.Equal(1, f.fpS.RowCount)
+            Assert.Equal("1001", f.fpS.Cells(0, 1).Text)
+            Assert.Equal("7", f.fpS.Cells(0, 5).Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' frmDM: a font kept with the screen-apply step (size, style, name) comes back the same when it is loaded.
+    ''' </summary>
+    <Fact>
+    Public Sub frmDM_저장한_폰트는_그대로_읽힌다()
+        Dim f As New frmDM("")
+        Try
+            Dim kept As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
+            SetField(f, "pdm", kept)
+            f.F폰트("화면적용", "거래처기본폰트2")
+            SetField(f, "pdm", Nothing)
+            f.F폰트("기본폰트")
+            Dim read = CType(Field(f, "pdm"), Font)
+            Assert.Equal(kept.Name, read.Name)
+            Assert.Equal(14.0F, read.SizeInPoints)
+            Assert.Equal(FontStyle.Bold, read.Style)
+        Finally
+            util.cfg("거래처기본폰트2", "")
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -154,4 +154,55 @@ Public Class MainViewTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The delivery statement (fmChkPrtDeliveryWin) as a print or preview draws its page: BeginPrint makes the fonts,
+    ''' then PrintPage, with the item file there, draws the form and the header text of both copies.
+    ''' </summary>
+    <Fact>
+    Public Sub 거래명세서_인쇄는_머리글_글자까지_그린다()
+        ProgramStart.BehindLicenceCheck()
+        modCommon.SetInfo = New clsSetInfo
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim items As Boolean = IO.File.Exists(modCommon.PrtFile)
+        Try
+            If Not items Then IO.File.WriteAllText(modCommon.PrtFile, "")
+            Using f As New fmChkPrtDeliveryWin(New DataTable), page As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(page)
+                Dim money As New Collection
+                money.Add("", "")
+                GetType(fmChkPrtDeliveryWin).GetField("SumMoney", flags).SetValue(f, money)
+                GetType(fmChkPrtDeliveryWin).GetMethod("_PDoc_BeginPrint", flags).Invoke(f, {Nothing, New Printing.PrintEventArgs})
+                Dim e As New Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing)
+                GetType(fmChkPrtDeliveryWin).GetMethod("_PDoc_PrintPage", flags).Invoke(f, {Nothing, e})
+                Assert.False(e.HasMorePages)
+            End Using
+        Finally
+            If Not items Then IO.File.Delete(modCommon.PrtFile)
+            If IO.File.Exists(ini) Then IO.File.Delete(ini)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The POS window's number pad (btum0 to btum9, beside the bt0 to bt9 keys): a pressed key adds its digit to the
+    ''' entry box.
+    ''' </summary>
+    <Fact>
+    Public Sub POS_숫자패드는_숫자만_입력란에_넣는다()
+        ProgramStart.BehindLicenceCheck()
+        ProgramStart.Thrown.Clear()
+        Dim f As New fmDalteVelMain
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.tbItem.Text = ""
+            Dim typed As New List(Of String)
+            AddHandler f.tbItem.TextChanged, Sub() typed.Add(f.tbItem.Text)
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.btum5, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Assert.Equal("5", typed.First)
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -209,4 +209,61 @@ Public Class SlipVatMemberTests
             config.is호스트OK = saved
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A settings file value that itself holds an equals sign (Dr_ini, as config.ini reads dr200.ini) is read whole, so
+    ''' the next save writes it back unchanged.
+    ''' </summary>
+    <Fact>
+    Public Sub Dr_ini_등호가_든_값을_그대로_읽는다()
+        Dim path As String = IO.Path.GetTempFileName()
+        Try
+            IO.File.WriteAllText(path, "[사용환경설정]" & vbLf & "URL=http://h/?a=1" & vbLf, Text.Encoding.UTF8)
+            Assert.Equal("http://h/?a=1", New Dr_ini(path).Read("사용환경설정", "URL", ""))
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' After a key is read from one section, the same key read from a section that lacks it gives the caller's default.
+    ''' </summary>
+    <Fact>
+    Public Sub Dr_ini_다른_섹션에_없는_키는_기본값이다()
+        Dim path As String = IO.Path.GetTempFileName()
+        Try
+            IO.File.WriteAllText(path, "[A]" & vbLf & "K1=1" & vbLf & "[B]" & vbLf & "K2=2" & vbLf, Text.Encoding.UTF8)
+            Dim ini As New Dr_ini(path)
+            Assert.Equal("1", ini.Read("A", "K1", "x"))
+            Assert.Equal("d", ini.Read("B", "K1", "d"))
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The waiting list's header table (clsWaitHeaders_List, as clsDbDrWait.HeaderDt hands it the date range's rows) makes
+    ''' one header row for a waiting order, with its order amount and its paid amount.
+    ''' </summary>
+    <Fact>
+    Public Sub 대기목록_헤더는_주문금액과_입금금액을_담는다()
+        modCommon.SetInfo = New clsSetInfo
+        Dim src As New DataTable
+        For Each c In {"대분류명", "수주명", "공장코드", "메모", SetInfo.SawonTitleName}
+            src.Columns.Add(c, GetType(String))
+        Next
+        For Each c In {"대분류코드", "합계수량", "수주금액", "입금금액", "배송비"}
+            src.Columns.Add(c, GetType(Decimal))
+        Next
+        src.Columns.Add("수주일", GetType(Date))
+        Dim r As DataRow = src.NewRow
+        r("대분류코드") = If(SetInfo.수주를견적으로대체, 14, 21) : r("대분류명") = "대기" : r("수주명") = "대기주문" : r("공장코드") = "F1"
+        r("메모") = "" : r(SetInfo.SawonTitleName) = "kim" : r("합계수량") = 3 : r("수주금액") = 10000 : r("입금금액") = 5000
+        r("배송비") = 2000 : r("수주일") = #1/5/2026#
+        src.Rows.Add(r)
+        Dim h As DataTable = New clsWaitHeaders_List(src).HeaderDT()
+        Assert.Equal(1, h.Rows.Count)
+        Assert.Equal("10000", CStr(h.Rows(0)(SetInfo.SujuName & "금액")))
+        Assert.Equal("5000", CStr(h.Rows(0)("입금금액")))
+    End Sub
 End Class

@@ -315,4 +315,75 @@ Public Class Open1Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The staff weather upload (CWeather직원업로드용, as CWeather______ calls it for a region: the host connection, the
+    ''' region, its XML code and the service address) on an answer whose header carries the service's success code "00"
+    ''' and a full set of eight observation items: it reads them and stores the answer under the XML code.
+    ''' </summary>
+    <Fact>
+    Public Sub 직원용_날씨수집이_정상응답을_읽고_저장한다()
+        Dim items As String = ""
+        For Each c In New String() {"PTY|1", "REH|60", "RN1|0", "T1H|5.2", "UUU|0.5", "VEC|100", "VVV|1.1", "WSD|2.1"}
+            items &= "<item><baseDate>20240315</baseDate><baseTime>0600</baseTime><category>" & c.Split("|"c)(0) & "</category><nx>60</nx><ny>127</ny><obsrValue>" & c.Split("|"c)(1) & "</obsrValue></item>"
+        Next
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "weather_" & Guid.NewGuid.ToString("N") & ".xml")
+        IO.File.WriteAllText(file, "<response><header><resultCode>00</resultCode><resultMsg>NORMAL_SERVICE</resultMsg></header><body><items>" & items & "</items></body></response>")
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE tbl_직원기본_원격 (code nvarchar(50), 직원정보 memo, 갱신일시 nvarchar(30))")
+        Try
+            ' The program's own connection class (each project compiles its own copy of the OleDb stand-in).
+            Dim conn As Object = Activator.CreateInstance(GetType(CWeather직원업로드용).Assembly.GetType("System.Data.OleDb.OleDbConnection"), ProgramStart.Database)
+            Dim result As String
+            Try
+                conn.Open()
+                result = New CWeather직원업로드용().F현재날씨XML_SUB_초단기실황_직원업로드(conn, "서울", "날씨시험1", New Uri(file).AbsoluteUri)
+            Finally
+                conn.Close()
+            End Try
+            Assert.Equal("True", result)
+            Assert.Contains("NORMAL_SERVICE", CStr(ProgramStart.Run(ProgramStart.Database, "SELECT 직원정보 FROM tbl_직원기본_원격 WHERE code = ?", "날씨시험1")))
+        Finally
+            ProgramStart.Run(ProgramStart.Database, "DROP TABLE tbl_직원기본_원격")
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The company picker (기초정보등록_회사선택, modal, as the customer screens' 회사변경 button opens it) lists every
+    ''' company on opening: one stored without a business number (null) shows with that column blank, and the one after
+    ''' it still gets its name and number.
+    ''' </summary>
+    <Fact>
+    Public Sub 회사선택창이_사업자번호_없는_회사도_목록에_보인다()
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE TBL_Company (사업자Autokey int, 상호 nvarchar(50), 사업자번호 nvarchar(20), 사용여부 nvarchar(1), 등록일 nvarchar(10), 담당자 nvarchar(20), 부가전화번호 nvarchar(20))")
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE TBL_Company_Master (사업자Autokey int)")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO TBL_Company VALUES (1, '가나상사', NULL, 'T', '2024-01-02', '김', '02')")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO TBL_Company VALUES (2, '다라상사', '1234567890', 'T', '2024-01-03', '이', '03')")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO TBL_Company_Master VALUES (1)")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO TBL_Company_Master VALUES (2)")
+        ProgramStart.Thrown.Clear()
+        Dim dlg As New 기초정보등록_회사선택
+        Dim listed As New Dictionary(Of String, String)
+        Try
+            ProgramStart.Answering(Function(f) f Is dlg, Sub(f)
+                                                             For r As Integer = 0 To dlg.fp1_sheet1.RowCount - 1
+                                                                 listed(dlg.fp1_sheet1.Cells(r, 0).Text) = dlg.fp1_sheet1.Cells(r, 1).Text
+                                                             Next
+                                                             dlg.Close()
+                                                         End Sub, Sub()
+                                                                      Try
+                                                                          dlg.ShowDialog()
+                                                                      Catch ex As Exception
+                                                                          ProgramStart.Thrown.Add(ex.GetType().Name & ": " & ex.Message)
+                                                                      End Try
+                                                                  End Sub)
+            Assert.Empty(ProgramStart.Thrown)
+            Assert.Equal("", listed("가나상사"))
+            Assert.NotEqual("", listed("다라상사"))
+        Finally
+            dlg.Dispose()
+            ProgramStart.Run(ProgramStart.Database, "DROP TABLE TBL_Company")
+            ProgramStart.Run(ProgramStart.Database, "DROP TABLE TBL_Company_Master")
+        End Try
+    End Sub
+
 End Class

@@ -207,4 +207,43 @@ Public Class Open2Tests
         Assert.Equal("처음", ProgramStart.Run(config.ConnStr, "SELECT D2003_0T FROM 발주수정시험 WHERE D2003_01 = 1"))
     End Sub
 
+    ''' <summary>
+    ''' The day's slip list (clsIL_List_DrPrt): a slip whose first line comes to 0, followed by a cash sale of 300 + 200,
+    ''' shows the sale as the slip's total.
+    ''' </summary>
+    <Fact>
+    Public Sub 일보_첫줄이_0인_전표는_판매액을_합계로_보인다()
+        Dim t As New DataTable
+        For Each c In {"NO", "CODENAME", "Item", "BigoSt", "Sort", "AC"}
+            t.Columns.Add(c)
+        Next
+        t.Columns.Add("DrType", GetType(Integer))
+        t.Columns.Add("idr", GetType(Integer))
+        For Each c In {"JanR", "SodeL", "SodeR"}
+            t.Columns.Add(c, GetType(Decimal))
+        Next
+        t.Rows.Add("7", "가나상사", "현금", "", "1", "", 1, clsDr.eKindOfJunpo.현금매출, 0D, 0D, 0D)
+        t.Rows.Add("7", "가나상사", "현금", "", "2", "", 1, clsDr.eKindOfJunpo.현금매출, 0D, 300D, 200D)
+        Dim list As DataTable = New clsIL_List_DrPrt(t).HeaderDt
+        Assert.Equal(1, list.Rows.Count)
+        Assert.Equal("500원", CStr(list.Rows(0)("totalSum")))
+    End Sub
+
+    ''' <summary>
+    ''' The customer kinds that the customer registration window lists (clsDbDrSqGeJong, FindOnlyGurae): the rows of
+    ''' SQ_Gejong marked for customers, in their Sortno order.
+    ''' </summary>
+    <Fact>
+    Public Sub 거래처구분_목록은_거래처용_구분을_순서대로_읽는다()
+        util.cfg("Dir", config.XDIR & "LORMELIA.MDB")
+        modCommon.SetInfo = New clsSetInfo
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE SQ_Gejong (dNo INTEGER, 구분 INTEGER, 구분명 TEXT(20), Name TEXT(20), GURAE INTEGER, Sortno INTEGER)")
+        For Each v As Object() In {New Object() {1, "도매", 1, 2}, New Object() {2, "소매", 1, 1}, New Object() {3, "직원", 0, 0}}
+            ProgramStart.Run(ProgramStart.Database, "INSERT INTO SQ_Gejong VALUES (?, ?, ?, ?, ?, ?)", v(0), v(0), v(1), v(1), v(2), v(3))
+        Next
+        Dim g As New clsDbDrSqGeJong
+        Assert.True(g.SelectDataTable("", clsSetInfo.eHowSearchGejong.FindOnlyGurae))
+        Assert.Equal({"소매", "도매"}, g.DTselect.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("구분명"))))
+    End Sub
+
 End Class

@@ -99,4 +99,78 @@ Public Class Open3Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The POS slip table (clsPanmeTable) as clsPanme.IncEa hands it a row's new quantity: the row keeps its unit price
+    ''' (Naeyuk), and its amount is that price times the new quantity.
+    ''' </summary>
+    <Fact>
+    Public Sub 판매전표_행의_수량을_바꾸면_단가는_그대로_금액만_다시_계산한다()
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
+        modCommon.SetInfo = New clsSetInfo
+        modMessage.MakeMessage(New Label)
+        Try
+            Dim slip As New DataTable
+            Dim t As New clsPanmeTable(slip, New DataTable)
+            Dim cust As New DataTable
+            cust.Columns.Add("Bcode", GetType(Integer)) : cust.Columns.Add("pIpsu", GetType(Integer)) : cust.Columns.Add("PanmeType1", GetType(Integer))
+            t.DtRow판매거래처 = cust.Rows.Add(1, 0, 0)
+            Dim r As DataRow = slip.NewRow
+            r("itName") = "콜라" : r("itemCode") = "1001" : r("Vatsauceip") = clsSetInfo.eItemVat.면세 : r("jackyo") = 0
+            r("Naeyuk") = 1000D : r("qty") = 1D : r("gongeup") = 1000D : r("Vat") = 0D : r("Gum") = 1000D
+            slip.Rows.Add(r)
+            t.CalcDatas()
+            t(CInt(r("Bcode"))) = 3D
+            Assert.Equal(3D, CDec(r("qty")))
+            Assert.Equal(1000D, CDec(r("Naeyuk")))
+            Assert.Equal(3000D, CDec(r("Gum")))
+        Finally
+            If IO.File.Exists(ini) Then IO.File.Delete(ini)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The single payment as fmPay feeds it to clsPayment, cash box first and then the card box: when the card leaves
+    ''' change, the cash kept is the cash typed less that change, so all that is received is the bill.
+    ''' </summary>
+    <Fact>
+    Public Sub 현금_뒤에_카드를_넣어_거스름이_나면_받은_합계는_결제금액이다()
+        Dim pay As New clsPayment(New DataTable, 50000D)
+        pay.MoneyKeyInCash = "40000"
+        pay.MoneyKeyInCard = "20000"
+        Assert.Equal("20000", pay.MoneyKeyInCard)
+        Assert.Equal("10,000", pay.MoneyChange)
+        Assert.Equal("30000", pay.MoneyCash)
+        Assert.Equal("50,000", pay.MoneyTotIpgum)
+    End Sub
+
+    ''' <summary>
+    ''' The account statement as fmAskPrtRecieptWin has clsGuraePrt fill it: a cash receipt row is listed with both of
+    ''' its amounts, and both count in the cash total, the total received and the closing balance.
+    ''' </summary>
+    <Fact>
+    Public Sub 거래명세서의_현금입금_행은_두_금액을_모두_입금합계에_넣는다()
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
+        Dim prt As String = IO.Path.Combine(Application.StartupPath, modCommon.PrtFile)
+        modCommon.SetInfo = New clsSetInfo
+        Try
+            Dim dt As New DataTable
+            For Each c In {"juminNumber", "sangho", "Daepyoja", "post1", "address1", "address2", "Uptae", "UpJong", "ippoomja", "AdminName"}
+                dt.Columns.Add(c, GetType(String))
+            Next
+            dt.Columns.Add("Gubun", GetType(Integer)) : dt.Columns.Add("HyungTaeCode", GetType(Integer))
+            dt.Columns.Add("Yubal1Nam", GetType(Decimal)) : dt.Columns.Add("Yubal2Nam", GetType(Decimal))
+            dt.Columns.Add("sugeumJuyun", GetType(Integer)) : dt.Columns.Add("ChulgeumIlja", GetType(Date))
+            Dim kind As Integer = clsSetInfo.eKindOfJunpo.현금입금
+            dt.Rows.Add("123-45-67890", "가게", "홍길동", "12345", "서울", "1층", "소매", "잡화", "본점", "관리자", kind, kind, 1000D, 500D, 1, Today)
+            Dim data As New Collection
+            Assert.True(New clsGuraePrt(dt).PrintGurae(data))
+            Assert.Equal(1500D, CDec(data("GeumAmt")))
+            Assert.Equal(1500D, CDec(data("HapGeum")))
+            Assert.Equal(CDec(data("BefCarry")) - 1500D, CDec(data("JanAmt")))
+        Finally
+            If IO.File.Exists(prt) Then IO.File.Delete(prt)
+            If IO.File.Exists(ini) Then IO.File.Delete(ini)
+        End Try
+    End Sub
+
 End Class

@@ -384,4 +384,53 @@ Public Class OwnClassesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The due check of the booked transactions (예약거래.예약날자체크, as GTIT예약금일only읽기 runs it for each booking): a
+    ''' monthly booking based on the 31st, carried over the short February, is due again on 31 March.
+    ''' </summary>
+    <Fact>
+    Public Sub 예약거래_31일_월간예약은_긴_달의_31일에_대상이_된다()
+        Using f As New 예약거래
+            f.al당일대상autokey = New ArrayList
+            GetType(예약거래).GetMethod("예약날자체크", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New GTIT_BOOK_INFO With {.기준일 = "2025-01-31", .주기 = 3}, #3/31/2025#, 7})
+            Assert.Equal({7}, f.al당일대상autokey.Cast(Of Integer).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A booking on a weekday of the month (cycles 7 to 10: the first, the last, the 1st and 3rd, the 2nd and 4th such
+    ''' weekday), booked four weeks before the screen's check day on the same weekday, is due on the check day as the
+    ''' screen holds it (with its time of day).
+    ''' </summary>
+    <Fact>
+    Public Sub 예약거래_몇째_요일_예약은_그_요일에_대상이_된다()
+        Using f As New 예약거래
+            f.al당일대상autokey = New ArrayList
+            Dim day As Date = f.dt체크기준일.Value
+            ' The last such weekday of its month takes cycle 8; otherwise the n-th takes 7, 10, 9 or 10.
+            Dim cycle As Integer = 8
+            If day.AddDays(7).Month = day.Month Then cycle = CInt(Choose((day.Day - 1) \ 7 + 1, 7, 10, 9, 10))
+            GetType(예약거래).GetMethod("예약날자체크", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New GTIT_BOOK_INFO With {.기준일 = util.DTOC4(day.AddDays(-28)), .주기 = cycle}, day, 9})
+            Assert.Equal({9}, f.al당일대상autokey.Cast(Of Integer).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The revised-invoice form (XVATedit, as XVAT hands it its reason dialog) checks the item lines of a grid before
+    ''' it saves and issues (F입력체크, as bt저장후전자발행_수정2 calls it): a line dated in another month than the invoice
+    ''' is reported and the check fails, so nothing is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub 수정계산서_다른_달의_품목행은_저장을_막는다()
+        Using f As New XVATedit With {.oVATedited = New VATedited With {.p수정사유 = 1}, .al입력위치 = New ArrayList}
+            f.Fp수정2S.Cells(10, 0).Text = "2026-03-15"
+            f.Fp수정2S.Cells(13, 0).Text = "4"
+            f.Fp수정2S.Cells(13, 1).Text = "1"
+            Dim before As Integer = ProgramStart.Messages.Count
+            Dim check = GetType(XVATedit).GetMethod("F입력체크", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.False(CBool(check.Invoke(f, New Object() {f.Fp수정2S, "입력완료_수정2"})))
+            Assert.True(ProgramStart.Messages.Count > before)
+        End Using
+    End Sub
+
 End Class

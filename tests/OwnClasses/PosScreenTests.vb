@@ -69,6 +69,45 @@ Public Class PosScreenTests
     End Sub
 
     ''' <summary>
+    ''' A note the user typed in the invoice item-name window and kept with OK (SetInfo.VatBigo) is the note the
+    ''' window shows when it opens again, so a second OK keeps it.
+    ''' </summary>
+    <Fact>
+    Public Sub 세금계산서_품목명창이_저장한_비고를_다시_보인다()
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "SetInfo.ini")
+        Try
+            Shown(New fmVatWrite, Sub(f)
+                                      f.tbVatBigo.Text = "3월분 조제료"
+                                      GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.btOk, {EventArgs.Empty})
+                                  End Sub)
+            Dim said = Shown(New fmVatWrite, Sub(f) Assert.Equal("3월분 조제료", f.tbVatBigo.Text))
+            Assert.Empty(said)
+        Finally
+            If IO.File.Exists(ini) Then IO.File.Delete(ini)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The cash payment window of a refund (clsPanme.Pay일반현금카드 with a minus amount): the on-screen backspace
+    ''' takes the amount down digit by digit and, at the last digit, leaves the minus for the next digit.
+    ''' </summary>
+    <Fact>
+    Public Sub 환불_현금결재창의_백스페이스가_마지막_숫자를_지우면_마이너스가_남는다()
+        modMessage.MakeMessage(New Label)
+        Shown(New fmPay(New DataTable, -5000D, clsPanme.ePayKind.현금결재, Nothing, 0D),
+                         Sub(f)
+                             Dim cash = f.Controls.Find("tbCashGum", True).Single
+                             cash.Focus()
+                             Application.DoEvents()
+                             Dim bs = f.Controls.Find("btBS", True).Single
+                             For i = 1 To 4
+                                 GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bs, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                             Next
+                             Assert.Equal("-", cash.Text)
+                         End Sub)
+    End Sub
+
+    ''' <summary>
     ''' A merchant's call log (GuraeGet's 담당리스트 menu hands it the merchant row): the merchant's own entries of
     ''' ValraTraDam fill the sheet from row 9, newest first; another merchant's do not show.
     ''' </summary>
