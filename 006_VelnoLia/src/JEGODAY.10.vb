@@ -63,6 +63,11 @@ Partial Public Class JEGODAY
             abok.fpS.Cells(row, abok.pos("전도", True)).Text = util.TRA(abnu, config.xxPICEA, "전도", -1, -1)
             abok.fpS.Cells(row, abok.pos("미가공", True)).Text = util.TRA(abnv, config.xxPICEA, "미가공", -1, -1)
             abok.fpS.Cells(row, abok.pos("기출고수량", True)).Text = util.TRA(abnu - abnv, config.xxPICEA, "기출고수량", -1, -1)
+            ' When cfgFWORK is 20, abmh is replaced before 작업재공량 is written, so that cell,
+            ' 작업재공량UNIT, 재공단가, wipWeight and wipBox below all use the new value.
+            If config.cfgFWORK = 20 Then
+                abmh = MainUt.nJI_UP(abmd, abme, "작업재공량01")
+            End If
             abok.fpS.Cells(row, abok.pos("작업재공량", True)).Text = util.TRA(abmh, config.xxPICEA, "작업재공량", -1, -1)
             abok.fpS.Cells(row, abok.pos("금가공", True)).Text = util.TRA(abmj, config.xxPICEA, "금가공", -1, -1)
             abok.fpS.Cells(row, abok.pos("현재고", True)).Text = util.TRA(abna, config.xxPICEA, "현재고", -1, -1)
@@ -81,13 +86,6 @@ Partial Public Class JEGODAY
             End If
             ' CInt of an empty cell value gives 0, while non-numeric text throws.
             linkCode = CInt(abok.fpS.Cells(row, abok.pos("품목연결코드", True)).Value)
-            ' When cfgFWORK is 20, abmh is replaced after 작업재공량 was already written from its
-            ' earlier value, so the 작업재공량 cell is written again here, and 작업재공량UNIT, 재공단가,
-            ' wipWeight and wipBox below use the new one.
-            If config.cfgFWORK = 20 Then
-                abmh = MainUt.nJI_UP(abmd, abme, "작업재공량01")
-                abok.fpS.Cells(row, abok.pos("작업재공량", True)).Text = util.TRA(abmh, config.xxPICEA, "작업재공량", -1, -1)
-            End If
             ' Valuation is computed only with the checkbox on; mode 36 takes field differences,
             ' and every other mode asks SUNIB.SUNIBF with linkCode, using abmd for the previous
             ' amount and the possibly replaced abmh for the day amount.

@@ -61,11 +61,11 @@ Public Class JI_RESIST
         Call F읽기("")
         '표시지점읽기
         Me.fpS.RowCount = 400
+        dt.DefaultView.Sort = "코드"
         For i As Integer = 1 To 400
             Dim cho As Integer = config.ini.dv.Find("30" & STRZERO(i, 3))
             Dim j As Integer = CInt(drVAL(CStr(config.ini.dv(cho).Item("내용")), True))
             Dim drview As DataView = dt.DefaultView
-            drview.Sort = "코드"
             If (j > 0) Then
                 cho = drview.Find(j)
                 If (cho > -1) Then

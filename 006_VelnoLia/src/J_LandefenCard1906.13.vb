@@ -193,9 +193,7 @@ Partial Public Class J_LandefenCard1906
                     Dim dstr3 As String
 
                     dstr3 = util.NullToStr(.Item("전표입력일자"))
-                    Dim dt3 As DateTime
-                    If dstr3 <> "" Then dt3 = DateTime.Parse(dstr3)
-                    fpS.Cells(i, colMap.pos("전표입력일자", True, True)).Value = If(dstr3 = "", "", dstr3 + " " + util.YOIL(dt3, False) + ")")
+                    fpS.Cells(i, colMap.pos("전표입력일자", True, True)).Value = If(dstr3 = "", "", dstr3 + " " + util.YOIL(DateTime.Parse(dstr3), False) + ")")
                     fpS.Cells(i, colMap.pos("결의번호", True, True)).Value = util.NullToStr(.Item("결의번호"))
 
                     ' The test reads the amount back from the formatted cell; a zero amount leaves

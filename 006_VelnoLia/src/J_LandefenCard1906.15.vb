@@ -219,6 +219,12 @@ Partial Public Class J_LandefenCard1906
                 End With
             Next
             isSUCCESS = FarPoint.Win.Spread.Model.SpreadSerializer.SaveXml(fpS2, s전체경로, False)
+            '------------------------------
+            If isSUCCESS Then
+                Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(s실행경로, s전체경로)
+                    proc.WaitForExit()
+                End Using
+            End If
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow : fmL.Close() : F에러리포트("엑셀변환 오류 : " & ex.Message, "J_LandefenCard1906.zvo", False)
             MsgBox("에러발생..관리자 문의" & ex.Message) : Return False
@@ -227,15 +233,6 @@ Partial Public Class J_LandefenCard1906
             Me.Cursor = Cursors.Arrow : fmL.Close()
             MsgBox("에러발생..관리자 문의") : Return False
         End If
-        '------------------------------
-        Try
-            Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(s실행경로, s전체경로)
-                proc.WaitForExit()
-            End Using
-        Catch ex As Exception
-            Me.Cursor = Cursors.Arrow : fmL.Close() : F에러리포트("엑셀변환 오류 : " & ex.Message, "J_LandefenCard1906.zvo", False)
-            MsgBox("에러발생..관리자 문의" & ex.Message) : Return False
-        End Try
         '-------------------------------
         Try : IO.File.Delete(s전체경로) : Catch ex As Exception : End Try
         '-------------------------------

@@ -64,10 +64,6 @@ Public Class J_Setting
         Catch ex As Exception
             larr = drSPLIT(mcprofileDefault2, "|", 5, 1000)
         End Try
-        If Convert.ToInt32(larr(0)) <> 0 AndAlso Convert.ToInt32(larr(1)) <> 0 AndAlso Convert.ToInt32(larr(2)) <> 0 AndAlso Convert.ToInt32(larr(3)) <> 0 AndAlso (NullToNum(larr(4)) <> 0 OrElse larr(4) = "Y") Then
-            Me.btn전체선택.Text = "전체취소"
-        End If
-
         ' Each of the first four fields must parse as an integer; zero clears the box and any
         ' other number checks it.
         If Convert.ToInt32(larr(0)) = 0 Then
@@ -98,6 +94,10 @@ Public Class J_Setting
             Me.chk적요.Checked = False
         Else
             Me.chk적요.Checked = True
+        End If
+
+        If chk거래처_기억.Checked AndAlso chk품목_기억.Checked AndAlso chk사원_기억.Checked AndAlso chk계정_기억.Checked AndAlso chk적요.Checked Then
+            Me.btn전체선택.Text = "전체취소"
         End If
 
         Me.bt더미.Focus()   '컨트롤 포커스 받아서 radio버튼 클릭되게 하는 경우 method호출 방지용

@@ -431,9 +431,9 @@ Module J_config
             cmd.Parameters.AddWithValue("@건", getDsCount)
             cmd.ExecuteNonQuery()
 
-            cn.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
             If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub

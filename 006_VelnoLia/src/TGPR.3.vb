@@ -372,53 +372,54 @@ Partial Public Class TGPR
                 ' The 20-field layout here is read back by position in the slot loop. 순서 is
                 ' stored at both index 6 and index 15.
                 arr1.Add(New Object() {코드, 품번, 대분류코드, 거래구분, 범위, 품명, 순서, 단가, 전단가, 전금액, 단가A, 부가세, 후공정, 감액, 출력바코드, 순서, 전표번호, 사이즈, 금액, 바코드})
-                ' The sort key is a prefix chosen by 출력순서, followed by drSTR(arr1.Count - 1, 5). The slot
+                Dim s순번 As String = drSTR(arr1.Count - 1, 5)
+                ' The sort key is a prefix chosen by 출력순서, followed by s순번, the entry's arr1 index. The slot
                 ' loop takes the rightmost five characters back as 순번 to fetch the arr1 entry.
                 ' Non-item and special-purpose codes get a single space in place of the
                 ' looked-up prefix.
                 Select Case 출력순서
                     Case 1
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & s순번)
                         Else
-                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(" " & s순번)
                         End If
                     Case 2
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(ItemReadFast(cn, "분류코드", 품번, False, False) & s순번)
                         Else
-                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(" " & s순번)
                         End If
                     Case 3
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & s순번)
                         Else
-                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(" " & s순번)
                         End If
                     Case 4
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & ItemReadFast(cn, "TRAIL", 품번, False, False) & s순번)
                         Else
-                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(" " & s순번)
                         End If
                     Case 5
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(ItemReadFast(cn, "거래구분", 품번, False, False) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & s순번)
                         Else
-                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(" " & s순번)
                         End If
                     ' Mode 6 puts the 대분류 name, passed through ASPACE with width 20, at the
                     ' front of the key. The slot loop cuts the first 20 characters back out as
                     ' 적요 and uses them as the subtotal group label.
                     Case 6
                         If 품번 > 0 And Array.IndexOf(x특수목적품목코드, 품번) = -1 Then
-                            arr2.Add(ASPACE(F대분류명(cn, 0, 품번), 20) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(ASPACE(F대분류명(cn, 0, 품번), 20) & ItemReadFast(cn, "분류", 품번, False, False) & ItemReadFast(cn, "분류코드", 품번, False, False) & s순번)
                         Else
-                            arr2.Add(" " & drSTR(arr1.Count - 1, 5))
+                            arr2.Add(" " & s순번)
                         End If
                     ' Any other order setting sorts by the position text alone.
                     Case Else
-                        arr2.Add(drSTR(arr1.Count - 1, 5))
+                        arr2.Add(s순번)
                 End Select
             End If
         Next

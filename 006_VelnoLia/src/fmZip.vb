@@ -107,9 +107,6 @@ Public Class fmZip
                             .Rows(0).Selected = True
                         End If
 
-                        reader.Close()
-                        conn.Close()
-
                         ' These widths add up to 540, which fits inside the 550-wide grid.
                         .Columns("우편번호").Width = 70
                         .Columns("시도").Width = 75
@@ -118,8 +115,6 @@ Public Class fmZip
                         .Columns("번지").Width = 95
 
                     Else
-                        reader.Close()
-                        conn.Close()
                         Me.Close()
                     End If
 

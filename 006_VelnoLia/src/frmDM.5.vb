@@ -90,9 +90,9 @@ Partial Public Class frmDM
         ' with amounts 100, 200 and 300 give one grid row with count 3 and total 600. The text
         ' columns of that row keep the first row's values.
         For rowIndex = 0 To pck.Count - 1
-            customerNo = If(IsDBNull(pck(rowIndex)("고객번호")), 0, pck(rowIndex)("고객번호"))          '고객
-            accountNo = If(IsDBNull(pck(rowIndex)("거래처")), 0, pck(rowIndex)("거래처"))             '거래처
-            amount = If(IsDBNull(pck(rowIndex)("매출환매출액")), 0D, pck(rowIndex)("매출환매출액"))          '금액
+            customerNo = util.chkNull(pck(rowIndex)("고객번호"), "N")          '고객
+            accountNo = util.chkNull(pck(rowIndex)("거래처"), "N")             '거래처
+            amount = util.chkNull(pck(rowIndex)("매출환매출액"), "N")          '금액
             receiptText = pck(rowIndex)("일괄영수")         '영수
             tradeNo = pck(rowIndex)(0)                      '거래번호
             invoiceNo = pck(rowIndex)("계산서번호")         '계산서번호
@@ -205,13 +205,11 @@ Partial Public Class frmDM
 
                 If browser.DialogResult = Windows.Forms.DialogResult.OK Then
                     browseResult = browser.retArr
-                    browser.Dispose()
                     ' The selected code is read from the first cell of the browser's returned
                     ' array.
                     code = browseResult(0, 0)
-                Else
-                    browser.Dispose()
                 End If
+                browser.Dispose()
         End Select
 
         Cursor = Cursors.Arrow

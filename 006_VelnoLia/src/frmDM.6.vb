@@ -16,10 +16,6 @@ Partial Public Class frmDM
 
 		Dim i, c, ee As Integer
 		Dim fm As New frmPRINT
-		' The print form is registered in config.al독립폼 before any row is copied, and the entry
-		' is removed again when the export stops with no rows.
-		Dim reg As Object() = New Object() {fm, ""}
-		config.al독립폼.Add(reg)
 		ReDim fm.spFIELD(4, 2)
         ' One row per output column: the chosen column name in the first slot, the other two slots
         ' empty.
@@ -61,7 +57,9 @@ Partial Public Class frmDM
 		Next y
 		
 		' With nothing selected a SIGN message is shown and the print form is never displayed.
-		If fm.fpS.RowCount = 0 Then config.al독립폼.Remove(reg) : fm.Dispose() : SIGN("??????", 2, "????", True, False, True) : Exit Sub
+		If fm.fpS.RowCount = 0 Then fm.Dispose() : SIGN("??????", 2, "????", True, False, True) : Exit Sub
+		' The print form is registered in config.al독립폼 only once it has rows to show.
+		config.al독립폼.Add(New Object() {fm, ""})
 		fm.Show()
 		
 	End Sub

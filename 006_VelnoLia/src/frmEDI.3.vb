@@ -13,8 +13,8 @@ Partial Public Class frmEDI
     ''' </summary>
     Private Sub EDI수주입고처리()
 
-        ' The wait cursor is set before any work starts, so both exits (the early Exit Sub when no
-        ' orders exist and the normal end) restore the arrow cursor themselves.
+        ' The wait cursor is set before any work starts; the Finally restores the arrow cursor on
+        ' both exits (the early Exit Sub when no orders exist and the normal end).
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Dim con As OleDbConnection = New OleDbConnection(config.ConnStr)
 
@@ -27,7 +27,7 @@ Partial Public Class frmEDI
         Dim 품목pCode As ArrayList
 
         ' One open connection is shared by 주요정보불러옴, ItemUT.ItemReadFast, ILUTIL.PriceConv and the
-        ' VAT reads below, and both exit paths close it.
+        ' VAT reads below, and the Finally closes it on every exit.
         con.Open()
         Try
 
@@ -95,11 +95,9 @@ Partial Public Class frmEDI
                     End If
                 Next
                 ' A count of 1 or less means only row 0 is left, so there is nothing to import and
-                ' the routine closes the connection, resets the cursor and returns.
+                ' the routine returns.
                 If .RowCount <= 1 Then
                     MsgBox("EDI수주건이 존재하지 않습니다.")
-                    con.Close()
-                    Me.Cursor = System.Windows.Forms.Cursors.Arrow
                     Exit Sub
                 End If
 
@@ -650,9 +648,6 @@ Partial Public Class frmEDI
 
         ' 단계1여부 is set only after the whole pass finishes; the early exit when no orders are found
         ' leaves it unchanged.
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
-
-
         단계1여부 = True
         Finally
             con.Close()

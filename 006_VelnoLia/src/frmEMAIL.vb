@@ -251,23 +251,17 @@ Public Class frmEMAIL
                 End If
                 Try
                     If Not ck사용자SMTP.Checked Then
-                        If Smtp송신(o메일, True) = False Then
-                            o메일.Dispose()
-                            Return False
-                        End If
+                        If Smtp송신(o메일, True) = False Then Return False
                     ElseIf Smtp송신_사용자(o메일, True) = False Then
-                        o메일.Dispose()
                         Return False
                     End If
-                Catch
-                    o메일.Dispose()
-                    Throw
-                End Try
 
-                ' ### 전송건별 문서명만 추출후 로그발생 ############################################
-                Dim nn As String = STRT(p문서명, " ", "")
-                F이메일카운트(o메일, nn, o메일.Attachments.Count)
-                o메일.Dispose()
+                    ' ### 전송건별 문서명만 추출후 로그발생 ############################################
+                    Dim nn As String = STRT(p문서명, " ", "")
+                    F이메일카운트(o메일, nn, o메일.Attachments.Count)
+                Finally
+                    o메일.Dispose()
+                End Try
 
 
                 '로그기록

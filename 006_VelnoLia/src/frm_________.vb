@@ -564,7 +564,6 @@ Public Class frm복수공급자등록선택
                 cmd.CommandText = str저장명령
 
                 cmd.ExecuteNonQuery()
-                cn.Close()
                 End Using
 
             Catch ex As Exception

@@ -215,8 +215,6 @@ Partial Public Class xMEMO_talk
 			' Builds a 77x60 JPEG thumbnail. Any failure, including aung being Nothing, leaves the
 			' thumbnail bytes Nothing and the post still proceeds.
 			Using ms As New MemoryStream(aung, 0, aung.Length)
-				ms.Write(aung, 0, aung.Length)
-				ms.Position = 0
 				사진 = Image.FromStream(ms, True)
 				사진 = XMEMO.ResizeImage(사진, New Size(77, 60), False)
 			End Using

@@ -75,8 +75,6 @@ Partial Public Class xMEMO_talk
                 mDefViewport0_StartRow = 1
                 fp.SetViewportPreferredHeight(0, startH)
                 fp.ShowRow(0, 0, VerticalPosition.Top)
-            Else
-                mDefViewport0_StartRow = 0
             End If
             fpS.SetActiveCell(lres, mFp유틸.pos("여부", True, True))
         End If
