@@ -170,15 +170,14 @@ Partial Public Class SetupASP
                 ' cTable is upper-cased, so a match needs the stored name to equal that upper-case
                 ' form.
                 If CallByName(dtschma.Rows(i).ItemArray(2), ObfuscatedStrings.Decode(3111338), CallType.Get) = cTable.ToUpper Then
-                    objConn.Close()
                     Return True
                 End If
             Next
-            objConn.Close()
         Catch e
             ' Any failure, such as the open failing, is shown in a message box, and the function
             ' falls through to return False.
             MsgBox(e.Message)
+        Finally
             objConn.Close()
         End Try
         Return False

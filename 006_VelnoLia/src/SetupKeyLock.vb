@@ -888,14 +888,13 @@ Public Class SetupKEYLOCK
                 dt = conn.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
                 For i = 0 To dt.Rows.Count - 1
                     If dt.Rows(i).ItemArray(2).ToUpper = cTable.ToUpper Then
-                        conn.Close()
                         Return True
                     End If
                 Next
-                conn.Close()
 
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
                 conn.Close()
             End Try
 

@@ -368,7 +368,7 @@ Partial Public Class TIOSHEET
             aogf(cn2, False)
             cn2.Close()
         End If
-        ' When aogs refuses the type, the combo, the type and the cursor are put back here, and
+        ' When aogs refuses the type, the combo and the type are put back here, and
         ' aode stays false so aoif(False) is skipped. aoif(False) runs whenever aode is true.
         If aogs() = False Then
             aode = False '여러번 들어오는것을 방지.
@@ -376,7 +376,6 @@ Partial Public Class TIOSHEET
             InWork = ILUTIL.aInWork(원본콤보인덱스)
             InWorkKind = ILUTIL.aInWorkKind(원본콤보인덱스)
             F창제목(False)
-            Cursor = Cursors.Arrow
         End If
         If aode Then
             aoif(False)

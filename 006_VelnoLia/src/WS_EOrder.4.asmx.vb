@@ -54,8 +54,8 @@ Partial Public Class WS_EOrder
         ' Any non-empty message means initialisation failed, and the caller gets the empty table
         ' with no error text.
         MESSAGE = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If MESSAGE <> "" Then
-            asii.Conn.Close()
             Return dt
         End If
 
@@ -102,12 +102,10 @@ Partial Public Class WS_EOrder
             ' When the open or the query fails, the caller gets the raw EAQNA table as it stands,
             ' not the BBS000D shape built below.
             cn.Close()
-            asii.Conn.Close()
             Return dt
         End Try
 
         cn.Close()
-        asii.Conn.Close()
 
         ' Builds a fixed shape of twelve string columns, so clients see the same layout whatever
         ' the QNA columns are.
@@ -230,8 +228,8 @@ Partial Public Class WS_EOrder
         asii.Conn.Open()
 
         MESSAGE = asii.ini.F공통처리초기화읽기(asii)
+        asii.Conn.Close()
         If MESSAGE <> "" Then
-            asii.Conn.Close()
             Return dt
         End If
 
@@ -255,7 +253,6 @@ Partial Public Class WS_EOrder
 
         Catch ex As Exception
             cn.Close()
-            asii.Conn.Close()
             Return dt
         End Try
 
@@ -288,13 +285,11 @@ Partial Public Class WS_EOrder
 
             Catch ex As Exception
                 cn.Close()
-                asii.Conn.Close()
                 Return dt
             End Try
         End If
 
         cn.Close()
-        asii.Conn.Close()
 
         dtBBS = New DataTable
         dtBBS = New DataTable

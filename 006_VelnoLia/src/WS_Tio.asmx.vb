@@ -205,10 +205,6 @@ Partial Public Class WS_TioSeek
 
 
     ''' <summary>
-    ''' A pen that callers may pass to DrawBox.
-    ''' </summary>
-    Private mLinePen As System.Drawing.Pen
-    ''' <summary>
     ''' GetX steps by this width for each column after the first.
     ''' </summary>
     Private mColWidth As Single

@@ -504,6 +504,7 @@ Partial Public Class WS_TioSeek
             ' and 15.
             If 품목코드 > 0 Or Not (공급가 + 세액 = 0) Then
                 행목록.Add(New Object() {거래구분, 품목코드, 거래처코드, 상대처코드, 적요, 규격, 과세구분, 출력수량, 수량표시, 보조수량표시, 단위, 공급가, 공급가표시, 세액, 비고, 과세구분, 순번, 참조, 보조수량, 메모, 거래일자, 그룹})
+                Dim 색인 As String = util.drSTR(행목록.Count - 1, 5)
 
                 ' Each key is a prefix plus the five-character index, so the default string sort
                 ' on 정렬키 orders lines by prefix, with the index breaking ties in original order.
@@ -513,36 +514,36 @@ Partial Public Class WS_TioSeek
                 Select Case aswz
                     Case 1
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713234", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713246", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713234", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713246", 품목코드, False, False) & 색인)
                         Else
-                            정렬키.Add("S3713256" & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add("S3713256" & 색인)
                         End If
                     Case 2
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713264", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713264", 품목코드, False, False) & 색인)
                         Else
-                            정렬키.Add("S3713278" & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add("S3713278" & 색인)
                         End If
                     Case 3
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713286", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713298", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713310", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713286", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713298", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713310", 품목코드, False, False) & 색인)
                         Else
-                            정렬키.Add("S3713320" & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add("S3713320" & 색인)
                         End If
                     Case 4
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713328", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713342", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713354", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713328", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713342", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713354", 품목코드, False, False) & 색인)
                         Else
-                            정렬키.Add("S3713364" & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add("S3713364" & 색인)
                         End If
                     Case 5
                         If 품목코드 > 0 And Array.IndexOf(config.x특수목적품목코드, 품목코드) = -1 Then
-                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713372", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713386", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713398", 품목코드, False, False) & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add(ItemUT.ItemReadFast(aszq.Conn, "S3713372", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713386", 품목코드, False, False) & ItemUT.ItemReadFast(aszq.Conn, "S3713398", 품목코드, False, False) & 색인)
                         Else
-                            정렬키.Add("S3713408" & util.drSTR(행목록.Count - 1, 5))
+                            정렬키.Add("S3713408" & 색인)
                         End If
                     Case Else
-                        정렬키.Add(util.drSTR(행목록.Count - 1, 5))
+                        정렬키.Add(색인)
                 End Select
             End If
         Next

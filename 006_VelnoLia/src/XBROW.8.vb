@@ -143,7 +143,6 @@ Partial Public Class XBROW   ' Form
             ' On OK the list is rebuilt, reloaded and redrawn, then athn is called with the new
             ' code; any other result deletes the record.
             If dao.ShowDialog = Windows.Forms.DialogResult.OK Then
-                dao.Dispose()
                 Call ItemForm()
                 Call DataLoad(False)
                 Call Display()
@@ -152,8 +151,8 @@ Partial Public Class XBROW   ' Form
             Else
                 p추가취소 = True
                 F거래처삭제(Now항목코드)
-                dao.Dispose()
             End If
+            dao.Dispose()
             ' Whether the dialog ended with OK is returned; when the append yields no code, the
             ' function falls through and returns False.
             Return dao.DialogResult = Windows.Forms.DialogResult.OK
@@ -175,7 +174,6 @@ Partial Public Class XBROW   ' Form
             Dao사원.MinimizeBox = False
             Dao사원.ShowDialog()
             If Dao사원.DialogResult = Windows.Forms.DialogResult.OK Then
-                Dao사원.Dispose()
                 Call ItemForm()
                 Call DataLoad(False)
                 Call Display()
@@ -186,8 +184,8 @@ Partial Public Class XBROW   ' Form
             Else
                 p추가취소 = True
                 F사원삭제(Now항목코드)
-                Dao사원.Dispose()
             End If
+            Dao사원.Dispose()
             Return Dao사원.DialogResult = Windows.Forms.DialogResult.OK
         End If
 
@@ -208,7 +206,6 @@ Partial Public Class XBROW   ' Form
             dao명함정보.ShowDialog()
             If dao명함정보.DialogResult = Windows.Forms.DialogResult.OK Then
 
-                dao명함정보.Dispose()
                 Call ItemForm()
                 Call DataLoad(False)
                 Call Display()
@@ -218,8 +215,8 @@ Partial Public Class XBROW   ' Form
             Else
                 p추가취소 = True
                 F명함삭제(Now항목코드)
-                dao명함정보.Dispose()
             End If
+            dao명함정보.Dispose()
             Return dao명함정보.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Function

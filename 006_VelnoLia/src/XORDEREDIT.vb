@@ -307,12 +307,10 @@ Public Class XORDERedit
         cmClnt.Parameters.Add("@p10", System.Data.OleDb.OleDbType.Decimal)
         cmClnt.Parameters.Add("@p11", System.Data.OleDb.OleDbType.VarChar, 255)
         cmClnt.Parameters.Add("@p12", System.Data.OleDb.OleDbType.VarChar, 30)
-        Dim I As Integer
-        ' Only the row that bt저장_Click wrote is scanned: the new last row when adding, otherwise
-        ' the active row. Exit For ends the loop after that single statement.
-        Dim 저장행 As Integer = fpS.ActiveRowIndex
-        If is추가 Then 저장행 = fpS.RowCount - 1
-        For I = 저장행 To 저장행
+        ' Only the row that bt저장_Click wrote is saved: the new last row when adding, otherwise
+        ' the active row.
+        Dim I As Integer = fpS.ActiveRowIndex
+        If is추가 Then I = fpS.RowCount - 1
             If Me.fpS.Cells(I, f.pos("D2003_0P", True, True)).Text <> "" Then
                 자료번호 = Me.fpS.Cells(I, f.pos("D2003_01", True, True)).Value
                 cmClnt.Parameters("@p1").Value = Me.fpS.Cells(I, f.pos("D2003_0P", True, True)).Text '발주번호
@@ -345,7 +343,6 @@ Public Class XORDERedit
                             ", D2003_2J = @p12" + _
         " WHERE D2003_01 = " + CStr(자료번호)
                     cmClnt.ExecuteNonQuery()
-                    Exit For
                 Else
                     cmClnt.CommandText = "INSERT INTO " + FILE + _
                             "(D2003_0P ,D2003_0J ,D2003_0C ,D2003_5C ,D2003_SC ,D2003_0N ,D2003_0Q, D2003_2Q, D2003_7Q, D2003_8W, D2003_0T, D2003_2J)" + _
@@ -356,10 +353,8 @@ Public Class XORDERedit
                     cmClnt.CommandText = "SELECT @@IDENTITY"
                     n커서위치 = -1
                     NewCode = cmClnt.ExecuteScalar
-                    Exit For
                 End If
             End If
-        Next
 
         Finally
             clnt.Close()

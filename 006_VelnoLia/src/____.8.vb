@@ -674,19 +674,7 @@ Public Class 예약거래
                     nn2 += 1
                     mLastDate = mBaseday.AddMonths(nn2 * 6)
 
-                Case 7
-                    예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
-                    Exit Sub
-
-                Case 8
-                    예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
-                    Exit Sub
-
-                Case 9
-                    예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
-                    Exit Sub
-
-                Case 10
+                Case 7, 8, 9, 10
                     예약날자체크2(gbookInfo, mCheckDay.Date, mCust)
                     Exit Sub
 

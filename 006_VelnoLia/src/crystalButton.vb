@@ -259,10 +259,9 @@ Public Class crystalButton : Inherits System.Windows.Forms.UserControl
             .Clear(myBKColor)
             Dim gfrmRect As New Rectangle(0, 0, Me.Width, Me.Height)
             Dim myBrush2 As Drawing2D.LinearGradientBrush
-            ' This brush is a starting value. It is replaced below whenever myHL is 0 or 1, the
-            ' only values the shown handlers assign.
-            myBrush2 = New Drawing2D.LinearGradientBrush(gfrmRect, tempTopGradientColor, myHLColor, 90.0F)
-            Dim mStartBrush As Drawing2D.LinearGradientBrush = myBrush2
+            ' The brush is set below whenever myHL is 0 or 1, the only values the shown handlers
+            ' assign; any other value gets the top-to-highlight brush after the cases.
+            myBrush2 = Nothing
             ' At angle 90 the first colour is at the top. The four cases are: hover and up gives
             ' top to highlight; hover and down gives highlight to top; away and up gives top to
             ' bottom; away and down gives bottom to top. Swapping the pair makes a pressed face
@@ -282,7 +281,7 @@ Public Class crystalButton : Inherits System.Windows.Forms.UserControl
                 End If
 
             End If
-            If myBrush2 IsNot mStartBrush Then mStartBrush.Dispose()
+            If myBrush2 Is Nothing Then myBrush2 = New Drawing2D.LinearGradientBrush(gfrmRect, tempTopGradientColor, myHLColor, 90.0F)
             Dim mRadius As Integer = 0
             ' The right and bottom edges are Width-1 and Height-1 so that DrawPath's 1-pixel pen
             ' stays inside the bitmap. For an 80x24 button they are 79 and 23.

@@ -269,7 +269,7 @@ Public Class fmAskPrtRecieptWin
         ' The printData entry chooses between two layouts: the Ipgum background with the deposit
         ' part, or the Youngsu background with the receipt part and item lines.
         If printData.Item(TWD(1041538)) = TWD(1041550) Then
-            printImage = New Bitmap(My.Resources.Ipgum)
+            printImage = My.Resources.Ipgum
             ' With the resolution set to 300 dpi, the image is drawn at the physical size that
             ' resolution implies, not at one page unit per pixel.
             printImage.SetResolution(300, 300)
@@ -294,7 +294,7 @@ Public Class fmAskPrtRecieptWin
             e.HasMorePages = False
 
         Else
-            printImage = New Bitmap(My.Resources.Youngsu)
+            printImage = My.Resources.Youngsu
             printImage.SetResolution(300, 300)
             e.Graphics.DrawImage(printImage, 1, 1)
             If System.IO.File.Exists(F도장파일()) = True Then

@@ -261,7 +261,7 @@ Public Class fmChkPrtDeliveryWin
 
 
         '인쇄
-        bmp = New Bitmap(My.Resources.Delivery)
+        bmp = My.Resources.Delivery
         ' At 300 dpi DrawImage draws the form image at its physical size in page units, so it
         ' lines up with the millimetre positions used for the text.
         bmp.SetResolution(300, 300)
@@ -296,7 +296,7 @@ Public Class fmChkPrtDeliveryWin
             ' deposit fields, and anything else draws the Youngsu form with the item summary and
             ' totals.
             If SumMoney.Item("영수증") = "영   수   증" Then
-                bmp = New Bitmap(My.Resources.Ipgum)
+                bmp = My.Resources.Ipgum
                 bmp.SetResolution(300, 300)
                 e.Graphics.DrawImage(bmp, 1, 585)
                 bmp.Dispose()
@@ -317,7 +317,7 @@ Public Class fmChkPrtDeliveryWin
                 prtIpgum(e.Graphics, newln)
                 PrtfmX = MmtoPoint(0)  '원복
             Else
-                bmp = New Bitmap(My.Resources.Youngsu)
+                bmp = My.Resources.Youngsu
                 bmp.SetResolution(300, 300)
                 e.Graphics.DrawImage(bmp, 1, 585)
                 bmp.Dispose()

@@ -272,7 +272,7 @@ Public Class fmChkPrtGurae
         e.Graphics.PageScale = 0.01
         e.Graphics.TranslateTransform(-mInfo.Left, -mInfo.Top)
 
-        bmp = New System.Drawing.Bitmap(My.Resources.blank300)
+        bmp = My.Resources.blank300
         bmp.SetResolution(300, 300)
         e.Graphics.DrawImage(bmp, 1, 1)
         bmp.Dispose()
@@ -282,7 +282,7 @@ Public Class fmChkPrtGurae
         ' the lower half. If only cbGuraeTo is checked, its form goes at the top.
         Dim gura As Single = 5
         If cbGuraeFrom.Checked Then
-            bmp = New System.Drawing.Bitmap(My.Resources.gr_to)
+            bmp = My.Resources.gr_to
             bmp.SetResolution(300, 300)
             e.Graphics.DrawImage(bmp, 1, gura)
             bmp.Dispose()
@@ -297,7 +297,7 @@ Public Class fmChkPrtGurae
             gura = gura + copyOffset
         End If
         If cbGuraeTo.Checked Then
-            bmp = New System.Drawing.Bitmap(My.Resources.gr_from)
+            bmp = My.Resources.gr_from
             bmp.SetResolution(300, 300)
             e.Graphics.DrawImage(bmp, 1, gura)
             bmp.Dispose()

@@ -312,18 +312,14 @@ Public Class fmChkPrtGyunjuk
         ' line up with the paper.
         e.Graphics.TranslateTransform(-prt.Left, -prt.Top)
 
-        Using res As Bitmap = My.Resources.blank300
-            bmp = New Bitmap(res)
-        End Using
+        bmp = My.Resources.blank300
         bmp.SetResolution(300, 300)
         ' The blank sheet goes down first, and the form image is drawn over it 0.05 inch lower.
         e.Graphics.DrawImage(bmp, 1, 1)
         bmp.Dispose()
 
         ttop = 5.0!
-        Using res As Bitmap = My.Resources.gr_a4
-            bmp = New Bitmap(res)
-        End Using
+        bmp = My.Resources.gr_a4
         bmp.SetResolution(300, 300)
 
         e.Graphics.DrawImage(bmp, 1.0!, ttop)

@@ -300,7 +300,7 @@ Public Class fmChkPrtRecieptWin
         ' 입원 selects the inpatient form and layout. Any other value, including an unexpected one,
         ' gets the outpatient form with the itemized summary.
         If colPrint.Item("구분") = "입원" Then ' 입원영수증
-            e3 = New Bitmap(My.Resources.Ipgum)
+            e3 = My.Resources.Ipgum
             ' At 300 DPI, DrawImage sizes the bitmap at pixels ÷ 300 inches. The scan therefore
             ' covers the form at its physical size whatever the printer resolution.
             e3.SetResolution(300, 300)
@@ -328,7 +328,7 @@ Public Class fmChkPrtRecieptWin
 
             e.HasMorePages = False
         Else
-            e3 = New Bitmap(My.Resources.Youngsu)
+            e3 = My.Resources.Youngsu
             e3.SetResolution(300, 300)
             e.Graphics.DrawImage(e3, 1, 1)
             e3.Dispose()
@@ -443,8 +443,6 @@ Public Class fmChkPrtRecieptWin
                 End If
             Loop
         End Using
-
-        mrStreamReader.Close()
 
         If nSerilNo > 0 Then
             nPosY_Cur = Cmd_x_y(nTotRow)
