@@ -28,13 +28,14 @@ Public Class frmEMAIL_Web
     ''' </summary>
     Function Smtp송신(ByVal o메일 As MailMessage, Optional ByVal is메시지 As Boolean = True) As Object
         Try
-            Dim sc As New SmtpClient()
+            Using sc As New SmtpClient()
             sc.Host = "smtp.example"
             sc.Credentials = New NetworkCredential("SMTP_USER", "SMTP_PASSWORD")
             sc.DeliveryMethod = SmtpDeliveryMethod.Network
 
             sc.Send(o메일)
             Return True
+            End Using
 
         Catch ex As Exception
             ErrorMsg = ex.Message
@@ -62,7 +63,7 @@ Public Class frmEMAIL_Web
             For Each oTo As String In a받는메일
                 ' MailAddress throws on a malformed or empty address, which jumps to the Catch and
                 ' ends the loop.
-                Dim mail As New MailMessage(New MailAddress(p보내는메일.Trim), New MailAddress(oTo))
+                Using mail As New MailMessage(New MailAddress(p보내는메일.Trim), New MailAddress(oTo))
 
                 mail.SubjectEncoding = System.Text.Encoding.UTF8
                 mail.BodyEncoding = System.Text.Encoding.UTF8
@@ -82,7 +83,7 @@ Public Class frmEMAIL_Web
                 ' A failed send returns at once, so later recipients get nothing while earlier
                 ' ones were already sent.
                 If Smtp송신(mail) = False Then Return False
-                mail.Dispose()
+                End Using
             Next
 
             Return True
