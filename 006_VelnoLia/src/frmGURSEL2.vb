@@ -121,8 +121,9 @@ Public Class frmGURSEL2
 
     Private Sub bt확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt확인.Click
         Dim ix As Integer
-        ' With MultiSelect off, this empty loop leaves ix at the single selected index; when
-        ' no row is selected, ix stays 0.
+        ' With no row selected there is no account to return, so the dialog stays open.
+        If ListView1.SelectedIndices.Count = 0 Then Exit Sub
+        ' With MultiSelect off, this empty loop leaves ix at the single selected index.
         For Each ix In ListView1.SelectedIndices
         Next
 
