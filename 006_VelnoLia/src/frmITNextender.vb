@@ -97,6 +97,39 @@ Public Class frmITNextender
         프로그래스바표시()
     End Sub
     '----------------------------------------------------------------------------
+    Private Sub Set안내(ByVal text As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf Set안내), text)
+        Else
+            lb안내.Text = text
+        End If
+    End Sub
+    '----------------------------------------------------------------------------
+    Private Sub Set진행최대(ByVal max As Integer)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Integer)(AddressOf Set진행최대), max)
+        Else
+            PBar1.Maximum = max
+            PBar1.Value = 0
+        End If
+    End Sub
+    '----------------------------------------------------------------------------
+    Private Sub 커서복원()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf 커서복원))
+        Else
+            Me.Cursor = Cursors.Arrow
+        End If
+    End Sub
+    '----------------------------------------------------------------------------
+    Private Sub 폼닫기()
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf 폼닫기))
+        Else
+            Me.Close()
+        End If
+    End Sub
+    '----------------------------------------------------------------------------
     Private Sub Start실행()
         ' Starts the timer before the thread so the clock and bar run from the first step.
         cf프로그래스바표시(True)
@@ -131,7 +164,7 @@ Public Class frmITNextender
         t지점 = New DataTable
         t본사금고 = New DataTable
         t현재고 = New DataTable
-        lb안내.Text = "본사 재고현황을 로딩 중입니다."
+        Set안내("본사 재고현황을 로딩 중입니다.")
         Dim PRODNO, zidx, idx, SAVEZIDX As Integer
         Dim 본사금액, 증가금액, 감소금액, 본사금액2, 증가금액2, 감소금액2 As Decimal
         Dim 합계금액, 기존금액 As Decimal
@@ -144,20 +177,20 @@ Public Class frmITNextender
         ' The loop below walks forward from the index Find returns for as long as PRODNO matches,
         ' so this sort must keep each product's rows together.
         t현재고.DefaultView.Sort = "PRODNO"
-        lb안내.Text = "본사 금고현황을 로딩 중입니다."
+        Set안내("본사 금고현황을 로딩 중입니다.")
         ' Grouped by PRODNO, giving one row per product. Only PRODNO is read later; it also sets
         ' the progress maximum.
         sql = "select PRODNO, (MAX(PLBASE)-AVG(SUMPLNOW)) AS 현금고 from 본사금고 group by PRODNO order by PRODNO"
         da = New OleDb.OleDbDataAdapter(sql, conn)
         da.Fill(t현금고)
-        lb안내.Text = "본사 납금계좌 금액을 로딩 중입니다."
+        Set안내("본사 납금계좌 금액을 로딩 중입니다.")
         ' Head-office rows (PNO=0) for MYEAR. The renamed column 제품번호 is what the view sorts and
         ' searches on.
         sql = "select PRODNO AS 제품번호, PLNOW AS 월납금 from 월납금 where PNO=0 and 년도=" & MYEAR
         da = New OleDb.OleDbDataAdapter(sql, conn)
         da.Fill(t월납금)
         t월납금.DefaultView.Sort = "제품번호"
-        lb안내.Text = "지점재고 로딩 중입니다."
+        Set안내("지점재고 로딩 중입니다.")
         ' The row count sets the loading strategy. Above 2,000,000 rows y1 is set, and the branch
         ' ledger is loaded one product at a time inside the loop instead of all at once.
         sql = "select count(*) from 지점금고" & MYEAR & "A"
@@ -185,7 +218,7 @@ Public Class frmITNextender
         ' A setting of 5 turns on the second posting, into the 본사금고 ledger (MO01). The table is
         ' loaded only in that case.
         If config.cfgFJUNINP5 = 5 Then
-            lb안내.Text = "본사금고 로딩 중입니다."
+            Set안내("본사금고 로딩 중입니다.")
             sql = "select * from 본사금고" & MYEAR & "A order by PRODNO,PACC"
             da = New OleDb.OleDbDataAdapter(sql, conn)
             da.Fill(t본사금고)
@@ -199,15 +232,15 @@ Public Class frmITNextender
         End If
 
         ' Progress counts products from t현금고, one per loop pass.
-        PBar1.Maximum = t현금고.Rows.Count
-        PBar1.Value = 0 : cnt = 0
+        Set진행최대(t현금고.Rows.Count)
+        cnt = 0
         '----------------------------------------------------
         cmd = conn.CreateCommand
         '----------------------------------------------
 
         For i As Integer = 0 To t현금고.Rows.Count - 1
             ' Status shows the position plus the running counters, updated before each product.
-            lb안내.Text = "제품별 재고 점검중 입니다.[" & i + 1 & "/" & t현금고.Rows.Count & "] 이월완료(" & 이월완료 & ") 이월미달(" & 이월미달 & ") 이월제외(" & 이월제외 & ") 새로생성(" & 이월초과 & ")"
+            Set안내("제품별 재고 점검중 입니다.[" & i + 1 & "/" & t현금고.Rows.Count & "] 이월완료(" & 이월완료 & ") 이월미달(" & 이월미달 & ") 이월제외(" & 이월제외 & ") 새로생성(" & 이월초과 & ")")
             cnt = cnt + 1
             PRODNO = t현금고.Rows(i)("PRODNO")
             ' A product with no source rows makes no writes but still advances progress.
@@ -386,12 +419,12 @@ Public Class frmITNextender
 
         ' One summary line per run. 지점 reports the number of source rows read.
         util.F에러리포트("본사:" & t현금고.Rows.Count & " 지점:" & t현재고.Rows.Count & " 완료:" & 이월완료 & " 미달:" & 이월미달 & " 제외:" & 이월제외 & " 새로생성:" & 이월초과, "년월일재고이월", False)
-        Me.Close()
+        폼닫기()
 
     End Sub
     '----------------------------------------------------------------------------
     Private Sub 재고통합()
-        Me.Cursor = Cursors.Arrow
+        커서복원()
         ' Runs before the arrays below are sized by xxJIEA.
         Initial.cfgF지점환경()
 
@@ -419,7 +452,7 @@ Public Class frmITNextender
                 Try
                     cn.Open()
                     For ii = 1 To xxJIEA
-                        lb안내.Text = "지점별 재고를 SCAN중 입니다. [" & i & "년도 지점-" & ii
+                        Set안내("지점별 재고를 SCAN중 입니다. [" & i & "년도 지점-" & ii)
                         ' Per-branch table: stbl followed by a three-digit number from STRZERO. A
                         ' branch table not listed in x전체테이블 leaves an empty DataTable, and the
                         ' insert loop passes over it.
@@ -437,10 +470,12 @@ Public Class frmITNextender
                     MsgBox("#Msgbox_Q688#", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Msgbox_Q688")
                     MainUt.F정상종료플래그(True)
                     x종료 = True
+                    cn.Close()
+                    Continue For
                 End Try
 
-                PBar1.Maximum = rowcnt
-                Me.PBar1.Value = 0 : cnt = 0
+                Set진행최대(rowcnt)
+                cnt = 0
                 cmd = cn.CreateCommand
                 ' One transaction per year, so the delete and every insert either commit together
                 ' or roll back together.
@@ -463,7 +498,7 @@ Public Class frmITNextender
 
                     For ii = 1 To xxJIEA
 
-                        lb안내.Text = "지점별 재고를 취합중 입니다. [" & i & "년도 지점-" & ii
+                        Set안내("지점별 재고를 취합중 입니다. [" & i & "년도 지점-" & ii)
                         '지점코드별로 자료를 scan
                         For j = 0 To Data(ii).Rows.Count - 1
                             Dim dr As DataRow = Data(ii).Rows(j)
@@ -482,7 +517,7 @@ Public Class frmITNextender
 
 
                     Next
-                    lb안내.Text = "취합처리가 완료되었습니다. 완료처리 중입니다. "
+                    Set안내("취합처리가 완료되었습니다. 완료처리 중입니다. ")
                     ' Commits only after every branch of the year has been inserted.
                     tr.Commit()
                     cn.Close()
@@ -497,6 +532,7 @@ Public Class frmITNextender
                         If Not tr.Connection Is Nothing Then util.F에러리포트("!INNER.Rollback!" & ex.GetType().ToString() & "Type 에러 발생!", "재고통합", False)
                         util.F에러리포트("!INNER.Rollback!" & ex2.ToString & " 롤백 실패!", "재고통합", False)
                     End Try
+                    cn.Close()
                     MsgBox("#MsgBox_I196##MsgBox_I197#", MsgBoxStyle.Information, "MsgBox_I196")
                     MainUt.F정상종료플래그(True)
                     x종료 = True
@@ -504,6 +540,6 @@ Public Class frmITNextender
             End If
         Next
         ' Closes only after every year in the range has been handled.
-        Me.Close()
+        폼닫기()
     End Sub
 End Class
