@@ -249,6 +249,10 @@ ORDER BY MISUSTAT
     ''' ran than PBar1.Maximum allowed.
     ''' </summary>
     Private Sub BAR_완료()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf BAR_완료))
+            Exit Sub
+        End If
         lbPer.Text = "미수미지급 진행 완료"
         PBar1.Value = PBar1.Maximum
         ListBox2.Items.Add("")
@@ -257,6 +261,10 @@ ORDER BY MISUSTAT
     End Sub
 
     Private Sub BAR_진행(ByVal msg As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf BAR_진행), msg)
+            Exit Sub
+        End If
         ' ProgressBar rejects a Value above Maximum, so the bar grows its Maximum first whenever a
         ' step would overshoot it.
         If PBar1.Maximum < PBar1.Value + 1 Then
@@ -295,7 +303,9 @@ ORDER BY MISUSTAT
         ' every key in one run must share them.
         Dim sYYMM As String : sYYMM = drLEFT(aMisuStat(0), 2)
         MI시작TIME = ToSECOND(x가상시계)
-        lbTIME.Text = "0분 0초" : lbTIME.Visible = True : pb시디.Visible = True
+        Me.Invoke(New MethodInvoker(Sub()
+                                        lbTIME.Text = "0분 0초" : lbTIME.Visible = True : pb시디.Visible = True
+                                    End Sub))
 
         str계정입력위치 = "SELECT CTITLE FROM B3120 WHERE YYMM LIKE '" & sYYMM
         str발생입력위치 = "SELECT CTITLE FROM B4120 WHERE YYMM LIKE '" & sYYMM
@@ -305,8 +315,10 @@ ORDER BY MISUSTAT
         ' Planned steps: 9 fixed BAR_진행 calls before the month loop, plus 6 per month, plus 2 per
         ' month with customers and 3 per month with items. Example: svFACC2 = 2, svFJEGO = 1 and 3
         ' months give 9 + (4 + 2 + 2 + 3) * 3 = 42.
-        PBar1.Maximum = 9 + ((4 + IIf(True, 2, 2) + IIf(svFACC2 = 2, 2, 0) + IIf(svFJEGO = 1, 3, 0)) * aMisuStat.Length)
-        PBar1.Value = 0 : ListBox2.Items.Clear()
+        Me.Invoke(New MethodInvoker(Sub()
+                                        PBar1.Maximum = 9 + ((4 + IIf(True, 2, 2) + IIf(svFACC2 = 2, 2, 0) + IIf(svFJEGO = 1, 3, 0)) * aMisuStat.Length)
+                                        PBar1.Value = 0 : ListBox2.Items.Clear()
+                                    End Sub))
 
         BAR_진행("계산프로그램 미수미지급처리")
         oConn1 = New OleDbConnection(ConnStr)
@@ -323,7 +335,7 @@ ORDER BY MISUSTAT
 
         ' Array sizes follow the server values, so index MINDEX and index MIBASE are the highest
         ' codes the aggregation can mark.
-        ReDim itEMctr1(MINDEX) : ReDim itEMctr2(MIBASE)
+        ReDim itEMctr1(MINDEX) : ReDim itEMctr2(MIBASE) : ReDim itEMctr2Ma(x계정최대인덱스)
 
         Dim iTR1 As Integer, isOK As Boolean, sMISUSTAT As String, iCA As Integer
         Dim MREC잡이익차이s As Integer = fMISU변환
@@ -359,7 +371,7 @@ ORDER BY MISUSTAT
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "")
             oConn1.Close()
-            Me.Close()
+            Me.Invoke(New MethodInvoker(AddressOf Me.Close))
         End Try
         dvACC = New DataView(dt계정합)
         ' Only GBN=2 rows are visible through dvACC, and the CODE sort lets Find(code) locate an
@@ -456,21 +468,27 @@ ORDER BY MISUSTAT
         End If
 
         oConn1.Close()
-        pb시디.Visible = False : lbTIME.Visible = False
-        tmBar.Enabled = False
+        Me.Invoke(New MethodInvoker(Sub()
+                                        pb시디.Visible = False : lbTIME.Visible = False
+                                        tmBar.Enabled = False
+                                    End Sub))
 
         ' In is강제총결산 mode the caller learns the outcome through DialogResult; otherwise the
         ' history list is refreshed and the buttons are enabled again.
         If is강제총결산 Then
-            If isOK Then
-                Me.DialogResult = System.Windows.Forms.DialogResult.OK
-            Else
-                Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-            End If
-            Me.Close()
+            Me.Invoke(New MethodInvoker(Sub()
+                                            If isOK Then
+                                                Me.DialogResult = System.Windows.Forms.DialogResult.OK
+                                            Else
+                                                Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+                                            End If
+                                            Me.Close()
+                                        End Sub))
         Else
-            ListBOX_SETTING()
-            bt실행.Enabled = True : ctmALL.Enabled = True
+            Me.Invoke(New MethodInvoker(Sub()
+                                            ListBOX_SETTING()
+                                            bt실행.Enabled = True : ctmALL.Enabled = True
+                                        End Sub))
             BAR_완료()
 
             MsgBox("미수미지급 완료", MsgBoxStyle.Information, "확인")
@@ -481,7 +499,7 @@ ORDER BY MISUSTAT
     ''' Processes one month. It zeroes the accumulators, sums the month's postings through 전표집계,
     ''' marks the codes to write, writes the month column of each marked account, total, customer
     ''' and item row, and on the LAST pass also rolls up the yearly totals. Then it saves every
-    ''' table in a fixed order. It returns False only when a read fails.
+    ''' table in a fixed order. It returns False when a read or a save fails.
     ''' </summary>
     Private Function 월별미수미지급(ByVal oConn As OleDbConnection, ByVal sMISUSTAT As String, Optional ByVal sLAST As String = "") As Boolean
         Dim nSUM As Decimal
@@ -505,6 +523,7 @@ ORDER BY MISUSTAT
         Else
             msgTITLE = sLAST
         End If
+        isMiNEW = False
         If msgTITLE = "LAST" Then
             isDACC = True
             ' isMiNEW is set when the month key compares as a string at or after the first five
@@ -542,7 +561,7 @@ ORDER BY MISUSTAT
         BAR_진행("" & sMISUSTAT & "" & dvACC.Count & "")
         ' Marks every account row that already has activity in this month or the other checked
         ' columns, so it is rewritten even if this month has no postings for it.
-        For iROW = 0 To dvACC.Count - 1
+        For iROW = dvACC.Count - 1 To 0 Step -1
             With dvACC(iROW)
                 iCODE = CInt(NullToNum(.Item("CODE")))
                 If isMakeAll OrElse .Item("YJAN" & sMM) <> 0 OrElse .Item("YJAN4") <> 0 OrElse .Item("") <> 0 Then
@@ -576,7 +595,7 @@ ORDER BY MISUSTAT
         End If
 
         ' For each marked code, the month column gets ITAMT of that code; a missing row is created
-        ' with every column set to 0 before the write.
+        ' with every other column set to 0 and GBN set to 2 before the write.
         For iTR2 = 1 To MINDEX
             iREC = -1
             If itEMctr1(iTR2) = -1 Then
@@ -587,6 +606,7 @@ ORDER BY MISUSTAT
                         drNEW_mi(m) = 0
                     Next
                     drNEW_mi("CODE") = iTR2
+                    drNEW_mi("GBN") = 2
                     dt계정합.Rows.Add(drNEW_mi)
                     ' The new row enters the CODE-sorted view and shifts positions, so the index
                     ' is looked up again rather than reused.
@@ -694,7 +714,7 @@ ORDER BY MISUSTAT
 
             ' Customer pass, the same as the account pass: mark active rows, write ITAMT별거래처 into
             ' the month column, roll up on LAST, and delete empty rows when compressing.
-            For iROW = 0 To dvMiTOT.Count - 1
+            For iROW = dvMiTOT.Count - 1 To 0 Step -1
                 With dvMiTOT(iROW)
                     iCODE = .Item("C3")
                     If isMakeAll OrElse .Item("YJAN" & sMM) <> 0 OrElse .Item("YJAN4") <> 0 OrElse .Item("") <> 0 Then
@@ -896,10 +916,11 @@ ORDER BY MISUSTAT
 
             BAR_진행("" & sMISUSTAT)
         Catch ex As Exception
-            ' An Update failure is reported and ends the save block, but the function still
-            ' returns True, so the caller goes on to the next month.
+            ' An Update failure is reported and ends the save block, and the function returns
+            ' False, so the caller stops before the next month.
             F에러리포트("" & mSTR & "" & sMISUSTAT & "" & ex.Message, "", False)
             MYERR = mSTR
+            Return False
         End Try
 
         Return True
@@ -1569,7 +1590,7 @@ ORDER BY MISUSTAT
         ' pb시디 is shown only while 미수미지급 is running, so closing mid-run reports Cancel.
         If pb시디.Visible Then
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Else
+        ElseIf Me.DialogResult <> System.Windows.Forms.DialogResult.Cancel Then
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
