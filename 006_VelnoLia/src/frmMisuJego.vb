@@ -278,7 +278,7 @@ Partial Public Class frmMisuJego
     ''' <summary>
     ''' The worker is aborted whenever one was created. lbTIME then decides the result: it is
     ''' visible only while F미수처리 runs, so a close during the run gives Cancel and a close after it
-    ''' gives OK.
+    ''' gives OK unless the run has already set Cancel.
     ''' </summary>
     Private Sub frmMisuJego_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
@@ -288,7 +288,7 @@ Partial Public Class frmMisuJego
 
         If lbTIME.Visible Then
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Else
+        ElseIf Me.DialogResult <> System.Windows.Forms.DialogResult.Cancel Then
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
 
@@ -508,6 +508,12 @@ Partial Public Class frmMisuJego
     ''' </summary>
     Private Sub BARSTEP(ByVal xSTR As String)
 
+        ' Progress is shown on the thread that owns the form.
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf BARSTEP), xSTR)
+            Exit Sub
+        End If
+
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(7184) Then
 
         Else
@@ -524,6 +530,51 @@ Partial Public Class frmMisuJego
         End If
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows lbTIME with the given text, on the thread that owns the form.
+    ''' </summary>
+    Private Sub 시간표시(ByVal sText As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf 시간표시), sText)
+            Exit Sub
+        End If
+        lbTIME.Text = sText
+        lbTIME.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Sets the planned step count and empties the bar, on the thread that owns the form.
+    ''' </summary>
+    Private Sub 진행초기화(ByVal nMax As Integer)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Integer)(AddressOf 진행초기화), nMax)
+            Exit Sub
+        End If
+        PBar1.Maximum = nMax
+        PBar1.Value = 0
+    End Sub
+
+    ''' <summary>
+    ''' Ends the run on the thread that owns the form and closes it with OK or Cancel.
+    ''' </summary>
+    Private Sub 작업종료(ByVal isOK As Boolean)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Boolean)(AddressOf 작업종료), isOK)
+            Exit Sub
+        End If
+        ' Hidden before closing, so frmMisuJego_Closing treats the run as finished. The timer
+        ' stops so the elapsed time freezes.
+        lbTIME.Visible = False
+        tmBar.Enabled = False
+
+        If isOK Then
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        End If
+        Me.Close()
     End Sub
     ''' <summary>
     ''' Main run on the worker thread. It loads every enabled table once, builds arr7, runs
@@ -554,10 +605,9 @@ Partial Public Class frmMisuJego
             sSTR = util.drLEFT(aMisuStat(0), 2)
             ' Start time for the elapsed display in tmBar_Tick.
             jsCNT = util.ToMiliSECOND(config.x가상시계)
-            lbTIME.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1319348)
             ' Stays visible for the whole run; frmMisuJego_Closing reads it to tell an interrupted
             ' run from a finished one.
-            lbTIME.Visible = True
+            시간표시(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1319348))
 
             sCHUL = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1319370) & sSTR
             sWIT = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1319378) & sSTR
@@ -568,20 +618,20 @@ Partial Public Class frmMisuJego
             ' employee and item extras that FmisuNextDay can add. With 3 months, svFACC2 = 2 and
             ' svFJEGO = 1 this gives 9 + 14 × 3 = 51. BARSTEP raises the maximum if a run takes
             ' more steps.
-            PBar1.Maximum = 9 + (12 + IIf(config.svFACC2 = 2, 1, 0) + IIf(config.svFJEGO = 1, 1, 0)) * aMisuStat.Length
-            PBar1.Value = 0
+            진행초기화(9 + (12 + IIf(config.svFACC2 = 2, 1, 0) + IIf(config.svFJEGO = 1, 1, 0)) * aMisuStat.Length)
 
 
             BARSTEP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1319408))
 
             oCon1 = New OleDbConnection(config.ConnStr)
+            Try
             oCon1.Open()
 
             BARSTEP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1319424))
 
             ' Highest customer code. It sizes aETTARR here and the customer accumulators in every
             ' month.
-            If is거래처결산 Then
+            If is거래처결산 OrElse is회계결산 Then
                 myCom = oCon1.CreateCommand
                 myCom.CommandText = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1319442)
                 nJunMax = CInt(myCom.ExecuteScalar)
@@ -734,7 +784,7 @@ Partial Public Class frmMisuJego
             End If
 
 
-            If is거래처결산 Then
+            If is거래처결산 OrElse is회계결산 Then
                 BARSTEP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1320610))
                 ' The customer-to-account map is loaded only here, and the arr7 loop below reads
                 ' dv_EttBal, so the ledger step depends on this one having run.
@@ -753,6 +803,7 @@ Partial Public Class frmMisuJego
                 ' arr7 is sized by nJunMax, so every customer code in dv_EttBal must lie within
                 ' 0..nJunMax.
                 ReDim arr7(nJunMax)
+                ReDim aEMPI(config.x계정최대인덱스)
                 For CNT = 0 To dv_EttBal.Count - 1
                     SANO = CInt(dv_EttBal(CNT).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1320758)))
                     arr7(SANO) = CDec(dv_EttBal(CNT).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1320770)))
@@ -811,26 +862,18 @@ Partial Public Class frmMisuJego
                 End If
             End If
 
-            oCon1.Close()
-            ' Hidden before closing, so frmMisuJego_Closing treats the run as finished. The timer
-            ' stops so the elapsed time freezes.
-            lbTIME.Visible = False
-            tmBar.Enabled = False
-
-            If TEMP Then
-                Me.DialogResult = System.Windows.Forms.DialogResult.OK
-            Else
-                Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-            End If
-            Me.Close()
+            Finally
+                oCon1.Close()
+            End Try
+            작업종료(TEMP)
         End If
 
     End Sub
     ''' <summary>
     ''' Processes one month. It zeroes the accumulators, has SQLGET feed them, writes the month
     ''' columns of the customer, ledger, employee and item rows (optionally rebuilding the yearly
-    ''' totals), then saves each table in turn. It returns False only when SQLGET fails. Save
-    ''' failures are caught and recorded in sErr, and True is still returned.
+    ''' totals), then saves each table in turn. It returns False when SQLGET fails or a save
+    ''' fails. Save failures are caught and recorded in sErr.
     ''' </summary>
     Private Function FmisuNextDay(ByVal Con As OleDbConnection, ByVal SDATE As String, Optional ByVal sFlag As String = "") As Boolean
         Dim sArr As ArrayList
@@ -1303,8 +1346,9 @@ Partial Public Class frmMisuJego
             End If
 
         Catch ex As Exception
-            ' A failed save does not change the return value; only the stage name is kept.
+            ' A failed save makes this month return False; the stage name is kept in sErr.
             sErr = sStep
+            Return False
         End Try
 
         ' Builds one text line per skipped item from its literal and code.
@@ -1315,7 +1359,7 @@ Partial Public Class frmMisuJego
             Next
         End If
 
-        ' True even if a save failed inside the Try block.
+        ' Reached only when every save in the Try block succeeded.
         Return True
     End Function
 
