@@ -300,7 +300,7 @@ Public Class frmMisu_Web
    ''' <summary>
    ''' Closes one month MMON. It accumulates voucher totals through LoadSlips, flags which rows need
    ''' writing, copies the totals into the month columns and, on total close, recomputes year
-   ''' balances. It then saves all tables. Returns False only when LoadSlips fails.
+   ''' balances. It then saves all tables. Returns False when LoadSlips fails or a table save fails.
    ''' </summary>
    Public Function MISUQ(ByVal MMON As String, ByVal END_MON As String) As Boolean
       Dim lnM As Decimal
@@ -404,7 +404,7 @@ Public Class frmMisu_Web
             mAccView.Item(q).Item(meEnd.컬럼M + psMonNo) = mAccAmt(psInd) 'moving
 
             '총결산인 경우 해당월 MDM에 월간 MDM 합계 반영
-            If END_MON = meEnd.키_월결산구분_총결산 Then
+            If mEndGubun = meEnd.키_월결산구분_총결산 Then
                If mIsTotal Then '총결산인 경우
                   ReDim arrMonMD(5)
                   For i = 1 To 12 '월간 M 반영
@@ -441,7 +441,7 @@ Public Class frmMisu_Web
                ' 해당월 DM, DM 누적의 업데이트
                mStatView.Item(q).Item(sDM) = mDebit(psInd)     '해당월 DM 합계
                mStatView.Item(q).Item(sCM) = mCredit(psInd)     '해당월 DM 누적 합계
-               If END_MON = meEnd.키_월결산구분_총결산 Then
+               If mEndGubun = meEnd.키_월결산구분_총결산 Then
                   If mIsTotal Then '총결산인 경우
                      lnDM = 0
                      lnCM = 0
@@ -500,7 +500,7 @@ Public Class frmMisu_Web
                mBudgetView.Item(q).Item(meEnd.컬럼M + psMonNo) = mBudgetAmt(psInd) 'moving
 
                '총결산인 경우 해당월 MDM에 월간 MDM 합계 반영
-               If END_MON = meEnd.키_월결산구분_총결산 Then
+               If mEndGubun = meEnd.키_월결산구분_총결산 Then
                   If mIsTotal Then '총결산인 경우
                      ReDim arrMonMD(5)
                      For i = 1 To 12 '월간 M 반영
@@ -586,7 +586,7 @@ Public Class frmMisu_Web
                      End If
                   End If
 
-                  If END_MON = meEnd.키_월결산구분_총결산 Then
+                  If mEndGubun = meEnd.키_월결산구분_총결산 Then
                      If mIsTotal Then '총결산인 경우
                         ' On total close, code 99 has its MARR and month columns cleared instead
                         ' of getting a carry-forward.
@@ -655,8 +655,10 @@ Public Class frmMisu_Web
          End If
       Catch ex As Exception
          ' An exception stops the remaining saves. The failing table's name is kept in
-         ' UpdateError, and the method still goes on to return True.
+         ' UpdateError, shown with the error, and the method returns False.
          UpdateError = UpdateTbName
+         MsgBox(UpdateError & " : " & ex.Message, MsgBoxStyle.Critical, "잔액이월 전표접수")
+         Return False
       End Try
       Return True
    End Function
