@@ -281,7 +281,7 @@ L50:
         ' b marks the last row, which closes every open level.
         b = ((i + 1) > (fps.RowCount - 1))
 
-        If b = True OrElse 건계기준 <> 전건기준 Then
+        If b = True OrElse 건계기준 <> 전건기준 OrElse 일계기준 <> 전일기준 OrElse 월계기준 <> 전월기준 Then
             ' A one-row group gets a subtotal only when is한건소계표시 is true.
             If (is한건소계표시 = True OrElse nCount > 1) Then
                 If is건계 = True Then
@@ -328,7 +328,7 @@ L50:
 
             ' This check does not depend on is일계, so day sums are reset at each day change even
             ' when no day row is shown.
-            If b = True OrElse 일계기준 <> 전일기준 Then
+            If b = True OrElse 일계기준 <> 전일기준 OrElse 월계기준 <> 전월기준 Then
                 If is일계 = True Then
 
                     fps.Rows.Add(i + 1, 1)
