@@ -368,9 +368,9 @@ Partial Public Class frmPRINT
             qhj.PrinterSettings.PrinterName = 임시
         End If
 
-        ' Landscape is written into the printer's default page settings as well as into
+        ' Landscape is written into the document's default page settings as well as into
         ' frmPREVIEW, so both agree on orientation.
-        qhj.PrinterSettings.DefaultPageSettings.Landscape = Me.ctm가로인쇄.Checked
+        qhj.DefaultPageSettings.Landscape = Me.ctm가로인쇄.Checked
 
 
         F.PD = Me.qhj
@@ -396,6 +396,7 @@ Partial Public Class frmPRINT
         ' form closes and qio is not called; otherwise the screen is restored and the cursor
         ' reset.
         F.ShowDialog()
+        F.Dispose()
         If isPDF작성only Then
             Me.Close()
         Else
