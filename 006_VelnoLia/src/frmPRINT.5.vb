@@ -238,9 +238,11 @@ Partial Public Class frmPRINT
                 fp.SaveExcel(SFILENAME, FarPoint.Excel.ExcelSaveFlags.SaveAsViewed)
                 util.F엑셀실행(SFILENAME)
             Catch ex As Exception
-                Return True
+                MsgBox(ex.Message)
+                Return False
             End Try
         Else
+            Dim app As Excel.Application = Nothing
             Try
                 ' Starts as the column letter of the array width; the loop below reuses this
                 ' variable for each field's column.
@@ -248,7 +250,7 @@ Partial Public Class frmPRINT
                 Dim 출력영역시작셀주소, 출력영역끝셀주소 As String
                 ' A new Excel instance is started through Interop, and one workbook and a
                 ' worksheet with a stored name are added to it.
-                Dim app As New Excel.Application
+                app = New Excel.Application
                 Dim book As Excel.Workbook
                 Dim sheet As Excel.Worksheet
                 With app
@@ -308,6 +310,12 @@ Partial Public Class frmPRINT
                     util.F엑셀실행(SFILENAME)
                 End With
             Catch ex As Exception
+                If app IsNot Nothing Then
+                    Try
+                        app.Quit()
+                    Catch
+                    End Try
+                End If
                 ' Any Interop failure is reported, and the message shown includes the target path.
                 util.F에러리포트(ProtectedText.Store.Decode(1338208) & ex.Message, ProtectedText.Store.Decode(1338232), False)
                 MsgBox(ProtectedText.Store.Decode(1338266) & SFILENAME & ProtectedText.Store.Decode(1338290) & ex.Message)
