@@ -48,7 +48,6 @@ Partial Public Class frmPRINT
                 ' fpE carries the text cell type for these columns.
                 If spFIELD(Cnt2, 1) = EcTypeEnum.String Then
                     fp.Sheets(Cnt1).Cells(0, Cnt2, fp.Sheets(Cnt1).RowCount - 1, Cnt2).CellType = TxtCell
-                    fp.Sheets(Cnt1).Cells(0, Cnt2, fp.Sheets(Cnt1).RowCount - 1, Cnt2).Text = ""
                 End If
             Next Cnt2
 
@@ -81,7 +80,7 @@ Partial Public Class frmPRINT
                 '전체 열병합
                 fpE.Sheets(Cnt1).Cells(0, 0).ColumnSpan = fp.Sheets(Cnt1).ColumnCount
 
-                fpE.Sheets(Cnt1).Cells(0, 0).Font = fontStyle_Contents    '폰트
+                fpE.Sheets(Cnt1).Cells(0, 0).Font = fontStyle_Title    '폰트
                 fpE.Sheets(Cnt1).Rows(0).CellType = TxtCell
                 '가운데정렬
                 fpE.Sheets(Cnt1).Cells(0, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
