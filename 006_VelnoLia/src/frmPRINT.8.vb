@@ -165,6 +165,7 @@ Partial Public Class frmPRINT
         ' One connection serves the helper calls, the audit insert, the update and F일결산표시. It is
         ' closed only after all of them.
         Dim fcn As New OleDbConnection(config.ConnStr) : fcn.Open()
+        Try
         Dim upcmd As OleDbCommand = fcn.CreateCommand()
         If itemcode > 0 Then
             ' 잔액 is the SUM of 거래처잔액 for this row key within the 년월 given by the first two
@@ -177,7 +178,7 @@ Partial Public Class frmPRINT
             If config.svFS_BALJU >= 1 And VelnoLia.util.ASCAN(New Integer() {1, 2, 3, 4, 13, 16, 17, 18, 20, 21, 22, 23}, 구분) > -1 Then
                 ' ExecuteScalar takes the first 재고번호 among the inbound rows whose 일자 begins with
                 ' YEAR4(potnbr) and whose 구분, vendor and 품목 match.
-                upcmd.CommandText = "SELECT e.재고번호 FROM 품목테이블 C Left JOin 입고테이블 D ON D.품목 = C.코드 Left Join 유통이력 e ON e.입고code = d.code WHERE D.일자 Like ? AND D.구분 = " + CStr(구분) + " AND D.벤더 = " + CStr(buncd) + " AND D.품목 = " + CStr(거래처번호)
+                upcmd.CommandText = "SELECT e.재고번호 FROM 품목테이블 C Left JOin 입고테이블 D ON D.품목 = C.코드 Left Join 유통이력 e ON e.입고code = d.code WHERE D.일자 Like ? AND D.구분 = " + CStr(구분) + " AND D.벤더 = " + CStr(buncd) + " AND D.품목 = " + CStr(itemcode)
                 upcmd.Parameters.Clear() : upcmd.Parameters.AddWithValue("@일자", util.YEAR4(potnbr) + "%")
                 rev = VelnoLia.util.NullToStr(upcmd.ExecuteScalar())
                 ' UpdateItemAmount runs twice when a 재고번호 is found: "ITIS" carries 잔액 and "ITOS" carries qty.
@@ -198,11 +199,13 @@ Partial Public Class frmPRINT
          "a.전산번호, a.프로그램ID FROM (잔액원장 AS a LEFT JOIN 요일 AS b ON a.요일번호 = b.요일번호)" +
          " WHERE 년월 = ? AND a.전산번호 = " + CStr(거래처코드)
         upcmd.Parameters.Clear() : upcmd.Parameters.AddWithValue("@년월", VelnoLia.util.drLEFT(potnbr, 2))
-        ' Only the first row is read, and its fields are taken as they are.
-        rr = upcmd.ExecuteReader : rr.Read()
-        전잔액 = rr("전월잔액") : 수정차변 = rr("수정차변") : 수정대변 = rr("수정대변")
-        거래처잔액 = rr("거래처잔액") : 거래처명 = rr("거래처명") : 거래처년도 = rr("v년도")
-        프로그램ID = rr("프로그램ID") : 전산번호 = rr("전산번호")
+        ' Only the first row is read, if there is one; null fields are taken as 0 or empty.
+        rr = upcmd.ExecuteReader
+        If rr.Read() Then
+            전잔액 = VelnoLia.util.NullToNum(rr("전월잔액")) : 수정차변 = VelnoLia.util.NullToNum(rr("수정차변")) : 수정대변 = VelnoLia.util.NullToNum(rr("수정대변"))
+            거래처잔액 = VelnoLia.util.NullToNum(rr("거래처잔액")) : 거래처명 = VelnoLia.util.NullToStr(rr("거래처명")) : 거래처년도 = VelnoLia.util.NullToNum(rr("v년도"))
+            프로그램ID = VelnoLia.util.NullToNum(rr("프로그램ID")) : 전산번호 = VelnoLia.util.NullToNum(rr("전산번호"))
+        End If
         ' A fresh command gives the insert an empty parameter collection, free of the 년월 parameter
         ' used above.
         rr.Close() : upcmd = fcn.CreateCommand
@@ -286,7 +289,10 @@ Partial Public Class frmPRINT
         ' The daily settlement display is called while the shared connection is still open, just
         ' before it is closed.
         ILUTIL.F일결산표시(fcn, potnbr, False)
+        Finally
+        If rr IsNot Nothing Then rr.Close()
         fcn.Close() : fcn.Dispose()
+        End Try
         MainUt.MISUCHECK("", potnbr, Nothing)
         ' The loop runs backwards so that RemoveRows doesn't shift rows not yet visited. It drops
         ' rows where util.SUBS of column 0 at position 2 gives "탄" or "".
@@ -309,10 +315,9 @@ Partial Public Class frmPRINT
             ' then gets the formatted balance in 잔액.
             If fpS.Cells(i, pos("수금액", True)).Text <> "" And
                          fpS.Cells(i, pos("입금", True)).Text <> "" Then
-            ElseIf fpS.Cells(i, pos("수금액", True)).Text <> "" OrElse
-                         fpS.Cells(i, pos("입금", True)).Text <> "" Then
+            ElseIf fpS.Cells(i, pos("수금액", True)).Text <> "" Then
                 ap수금내역 = ap수금내역 + VelnoLia.util.drVAL(fpS.Cells(i, pos("수금액", True)).Text, True)
-            Else
+            ElseIf fpS.Cells(i, pos("입금", True)).Text <> "" Then
                 ap수금내역 = ap수금내역 - VelnoLia.util.drVAL(fpS.Cells(i, pos("입금", True)).Text, True)
             End If
             fpS.Cells(i, pos("잔액", True)).Text = VelnoLia.util.TRG(ap수금내역, config.xxPICGUM, "UP")
@@ -322,7 +327,7 @@ Partial Public Class frmPRINT
         ' both.
         P일계월계(fpS, False, 일계월계 = 1 Or 일계월계 = 3, 일계월계 = 2 Or 일계월계 = 3, 0, False, True)
         zReadTwo = util.SUBS(fpS.Cells(fpS.RowCount - 1, 0).Text, 2, 1)
-        If zReadTwo = "탄" Or zReadTwo = "" Then fpS.Cells(i, pos("잔액", True)).Text = ""
+        If zReadTwo = "탄" Or zReadTwo = "" Then fpS.Cells(fpS.RowCount - 1, pos("잔액", True)).Text = ""
         If 일계월계1 = 0 Then
             ' Appends the total row: a top border across all columns, then zLine followed by the
             ' final balance, spanning every column.
