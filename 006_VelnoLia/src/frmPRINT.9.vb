@@ -208,8 +208,8 @@ Partial Public Class frmPRINT
                 ElseIf spFIELD(ii, 2) = "최대" Then
                     Dim m1 As Decimal
                     m1 = drVAL(fpS.Cells(i, ii).Text, True)
-                    d1(ii) = m1
-                    d2(ii) = m1
+                    If n총건수 = 1 OrElse m1 > d1(ii) Then d1(ii) = m1
+                    If n건수 = 1 OrElse m1 > d2(ii) Then d2(ii) = m1
 				End If
 			Next
             If is소계 Then
