@@ -324,7 +324,7 @@ Public Class frmPREVIEW
     ''' </summary>
     Private Sub PrintPreviewControl1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintPreviewControl1.Click
         PrintPreviewControl1.Focus()
-        btNext_Click(sender, e)
+        ' Mouse buttons page in PrintPreviewControl1_MouseUp.
     End Sub
 
     Private Sub tb종료페이지_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb종료페이지.LostFocus
@@ -523,10 +523,14 @@ Public Class frmPREVIEW
         Dim strFilename As String
         ' Only files ending in 거래명세서.pdf are picked up, whatever p문서명 is. Each copy gets a running
         ' number i and today's date, is written by relative path and is uploaded right away.
-        ' File.Copy does not overwrite, so an existing name with the same number throws.
+        ' An existing name moves the number on to the next free one.
         For Each fi As System.IO.FileInfo In directoryInfo.GetFiles("*거래명세서.pdf")
             i = i + 1
             strFilename = strFirst & "_" & Format(Now, "yyyyMMdd") & "순" & STRZERO(i, 3) & "인터넷.pdf"
+            Do While System.IO.File.Exists(strFilename)
+                i = i + 1
+                strFilename = strFirst & "_" & Format(Now, "yyyyMMdd") & "순" & STRZERO(i, 3) & "인터넷.pdf"
+            Loop
             System.IO.File.Copy(fi.FullName, strFilename)
             aFilelist.Add(strFilename)
             ftp.UploadFile(strFilename)
@@ -584,6 +588,7 @@ Public Class frmPREVIEW
 
 
         Dim conn As New OleDb.OleDbConnection(config.LMSConnStr)
+        Try
         conn.Open()
 
         cmm = conn.CreateCommand
@@ -639,6 +644,13 @@ Public Class frmPREVIEW
             cmm.ExecuteNonQuery()
 
         Loop While i < aFilelist.Count
+        Catch ex As Exception
+            conn.Close()
+            Me.Cursor = Cursors.Arrow
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "문자발송")
+            Me.Close()
+            Exit Sub
+        End Try
 
         conn.Close()
 
