@@ -462,11 +462,11 @@ Public Class frmPriceRet_Web
         Dim itemcode_in As String = "" : Dim Stmp As Integer
 
         ' Turns the item codes into an SQL list. For example, {5,7,9} becomes "5,7,9,", and drLEFT
-        ' drops the trailing comma to give "(5,7,9)".
+        ' drops the trailing comma to give "ITEMCODE IN (5,7,9)".
         For Stmp = 0 To selITEM.Length - 1
             itemcode_in &= selITEM(Stmp) & ","
         Next
-        itemcode_in = "(" & util.drLEFT(itemcode_in, itemcode_in.Length() - 1) & ")"
+        itemcode_in = "ITEMCODE IN (" & util.drLEFT(itemcode_in, itemcode_in.Length() - 1) & ")"
 
         n올해 = CTOD(mdate).Year                '올해
         If oDr.cfgPRICE_YEAR > 0 Then n시작년도 = n올해 - oDr.cfgPRICE_YEAR + 1
@@ -685,13 +685,14 @@ Public Class frmPriceRet_Web
             '   - union all 시 각 쿼리의 순서에 신경 써야 한다(2건 이상이면 수량을 취하므로)
             '-----------------------------------------------------------------------------------'
             ms = "select ISITEM,DAYGUBUN as yymm,DANGA,DANGA1,DANGA2 from stlae WHERE " & _
-                 "YYMM ='" & cYY(Y) & "' UNION ALL" & _
+                 "YYMM ='" & cYY(Y) & "' AND " & sqlFilter & " UNION ALL" & _
                  " select 6 as ISITEM,YYMM,DANGA,DANGA1,DANGA2 from reffi where " & _
                   sqlFilter & _
-                 " WHERE YYMM <= ?"
+                 " AND YYMM <= ?"
 
             da = New OleDbDataAdapter(ms, conn)
             If mgt IsNot Nothing Then da.SelectCommand.Parameters.AddWithValue("@KAMSUINP", mgt)
+            If mgt IsNot Nothing Then da.SelectCommand.Parameters.AddWithValue("@KAMSUINP2", mgt)
             da.SelectCommand.Parameters.AddWithValue("@YYMM", If(mDate, ""))
             dt = New DataTable
             ' A failed query shows the message and leaves an empty table, so that year yields no
@@ -809,7 +810,7 @@ Public Class frmPriceRet_Web
         conn = oDr.Conn
 
         Dim mss As String
-        mss = "SELECT 마감상태 FROM BG_ITEM WHERE 코드=" & ItemReadFast(conn, "코드", itemcode, False, False)
+        mss = "SELECT 마감상태,마감할인율 FROM BG_ITEM WHERE 코드=" & ItemReadFast(conn, "코드", itemcode, False, False)
         da = New OleDbDataAdapter(mss, conn)
         dt = New DataTable
         da.Fill(dt)
