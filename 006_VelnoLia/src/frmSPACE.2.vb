@@ -174,7 +174,7 @@ Partial Public Class frmSPACE
             vp.nOutMargV = qqv
             vp.nOutMargH = qqw
             vp.nOutMargB = qqx
-            vp.ShowDialog() : Exit Sub
+            vp.ShowDialog() : vp.Dispose() : Exit Sub
         End If
 
         '프린터 바로지정
