@@ -300,7 +300,7 @@ Partial Public Class frmSPACE
         ' 49, the same row the tail of qqr marks.
         Me.Fp거래_품목48.Sheets(0).Cells(Me.Fp거래_품목48S.RowCount - 1, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 
-        If util.cfg숫자("보관용", "인쇄", "") = 0 Then
+        If util.cfg숫자("보관용", "인쇄", "") >= 1 Then
 
             If util.cfg숫자("보관용", "인쇄", "") >= 1 Then
 
