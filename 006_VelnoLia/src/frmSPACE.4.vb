@@ -482,7 +482,7 @@ END_:
         ' The flag is raised only while the margin control is set from the sheet.
         If iCol = 0 Then
             qrh = True
-            up왼쪽여백.Value = Fp세금_책번호.Sheets(0).Columns(0).Width
+            up왼쪽여백.Value = Math.Max(up왼쪽여백.Minimum, Math.Min(up왼쪽여백.Maximum, CDec(Fp세금_책번호.Sheets(0).Columns(0).Width)))
             qrh = False
         End If
 
