@@ -105,7 +105,7 @@ Partial Public Class frmSPACE
     End Sub
     ''' <summary>
     ''' Columns 2 to 5 are kept equal. For example, resizing column 4 to 25 sets columns 2, 3 and 5
-    ''' to 25. Column 0 spreads to the four other tax grids and is also written into up하단조정.
+    ''' to 25. Column 0 spreads to the four other tax grids and is also written into up왼쪽여백.
     ''' </summary>
     Private Sub qsk(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp세금_합계금액.ColumnWidthChanged
 
@@ -131,10 +131,10 @@ Partial Public Class frmSPACE
         End If
 
         ' This check runs after the spreading step, so the other grids already hold the new width
-        ' when up하단조정 is updated.
+        ' when up왼쪽여백 is updated.
         If ncol = 0 Then
             qrh = True
-            up하단조정.Value = CDec(Fp세금_합계금액.Sheets(0).Columns(0).Width)
+            up왼쪽여백.Value = CDec(Fp세금_합계금액.Sheets(0).Columns(0).Width)
             qrh = False
             Return
         End If
@@ -193,7 +193,14 @@ Partial Public Class frmSPACE
 
         If ncol = 0 Then
             qrh = True
-            up왼쪽여백.Value = CDec(Fp거래_상호.Sheets(0).Columns(0).Width)
+            Try
+                up왼쪽여백.Value = CDec(Fp거래_상호.Sheets(0).Columns(0).Width)
+            Catch ex As Exception
+                up왼쪽여백.Value = up왼쪽여백.Maximum
+                Fp거래_상호.Sheets(0).Columns(0).Width = CSng(up왼쪽여백.Maximum)
+                Fp거래_품목.Sheets(0).Columns(0).Width = CSng(up왼쪽여백.Maximum)
+                Fp거래_품목48.Sheets(0).Columns(0).Width = CSng(up왼쪽여백.Maximum)
+            End Try
             qrh = False
             Return
         End If
