@@ -45,7 +45,7 @@ Partial Public Class frmSPACE
                     Me.Fp회계전표.Sheets(0).DefaultStyle.Font = Me.FontDlg.Font
                 End If
             Case Else
-                sf_s = util.SUBS(s3, 1, 5)
+                sf_s = util.SUBS(s3, 1, 3)
                 ' Val reads a leading number and gives 0 for text. So an unreadable size, or one
                 ' outside 8 to 36, resets all three parts to 9 points, style 0 and 굴림체.
                 If Val(sf_s) < 8 Or Val(sf_s) > 36 Then
@@ -56,9 +56,9 @@ Partial Public Class frmSPACE
                     If sf_s.Trim = "" Then sf_s = "9"
                     ' The style character goes through CInt(Val()) to a FontStyle value, so "0" is
                     ' Regular and "1" is Bold. A blank becomes 0.
-                    sf_ = util.SUBS(s3, 6, 1)
+                    sf_ = util.SUBS(s3, 4, 1)
                     If sf_.Trim = "" Then sf_ = "0"
-                    sf_n = util.SUBS(s3, 7, 10000000)
+                    sf_n = util.SUBS(s3, 5, 10000000)
                     If sf_n.Trim = "" Then sf_n = "굴림체"
                 End If
                 ' Each grid gets its own new Font built from the same name, size and style.
