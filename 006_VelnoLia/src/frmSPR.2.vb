@@ -317,6 +317,7 @@ Partial Public Class frmSPR
 
         ' ShowDialog blocks, so F인쇄 returns only after the preview window is closed.
         xf.ShowDialog()
+        xf.Dispose()
     End Sub
 #End Region
 
