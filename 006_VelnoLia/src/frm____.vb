@@ -106,6 +106,10 @@ Public Class frm선입선출
 
     '진행상태 표시용 ListBox처리 
     Private Sub ListBOX추가(ByVal cmsg As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf ListBOX추가), cmsg)
+            Exit Sub
+        End If
         If cmsg.Length > 0 Then
             Me.ListBox1.Items.Add(cmsg)
         End If
@@ -218,7 +222,7 @@ Public Class frm선입선출
         ' Each year in the range has its own dn1forA table; Fill adds every year's rows into the
         ' same d2.
         For i = y1 To y2
-            y = "SELECT dn1forA.* FROM dn1forA" & cYY(i) & " WHERE dn1forA.dn구분 IN(?)"
+            y = "SELECT dn1forA.* FROM dn1forA" & cYY(i) & " AS dn1forA WHERE dn1forA.dn1년 <= ?"
             ca1 = New OleDb.OleDbDataAdapter(y, ParamConn)
             ca1.SelectCommand.Parameters.AddWithValue("?", Me.m_mday2)
             ca1.Fill(d2)
@@ -242,13 +246,13 @@ Public Class frm선입선출
             d3 = New DataTable
             ca1.Fill(d3)
             ' The sort must be set before Find in the loop below, which uses it as the search key.
-            d3.DefaultView.Sort = "dc3sunb,dc2code,dc2gum"
+            d3.DefaultView.Sort = "dc2code"
         End If
 
         ' Matches the increments used below: one per sales row in each of the two sheet passes,
         ' one per movement and ten per row in the valuation loop. For example, 100 sales rows and
         ' 50 movements give 200 + 50 + 1000 = 1250.
-        Me.PBar1.Maximum = (d1.Rows.Count * 2) + d2.Rows.Count + (d1.Rows.Count * 10)
+        Call 진행최대설정((d1.Rows.Count * 2) + d2.Rows.Count + (d1.Rows.Count * 10))
 
         Call ListBOX추가("재고계산파일 로딩....")
 
@@ -260,7 +264,7 @@ Public Class frm선입선출
         For row = 0 To d1.Rows.Count - 1
             Me.m_val += 1
             With d1.Rows(row)
-                R = NullToNum(.Item("판매실행번호"))
+                R = NullToNum(.Item("수량"))
                 SV.Cells(row, fp.pos("JEGO.상품코드", True, True)).Value = .Item("상품코드")
                 SV.Cells(row, fp.pos("JEGO.Sn1월", True, True)).Value = .Item("월1")
                 SV.Cells(row, fp.pos("JEGO.수량", True, True)).Value = R
@@ -345,11 +349,11 @@ Public Class frm선입선출
         For row = 0 To SV.RowCount - 1
             Me.m_val += 10
             Me.work_curMsg = row & "번째 작업중..." & SV.RowCount
-            ' Opening quantity for the item; IV2 below is 1기_재고금액 minus outgoing, returned,
+            ' Opening quantity for the item; IV2 below is the negative of outgoing, returned,
             ' scrapped and transferred-out quantities, plus incoming, taken-back and
             ' transferred-in quantities.
             IV1 = SV.Cells(row, fp.pos("JEGO.1기_재고수량", True, True)).Value
-            IV2 = SV.Cells(row, fp.pos("JEGO.1기_재고금액", True, True)).Value _
+            IV2 = 0 _
                 - SV.Cells(row, fp.pos("JEGO.출고수량", True, True)).Value _
                 - SV.Cells(row, fp.pos("JEGO.반품수량", True, True)).Value _
                 - SV.Cells(row, fp.pos("JEGO.폐기수량", True, True)).Value _
@@ -390,6 +394,22 @@ Public Class frm선입선출
 
         ' OK tells the caller that GIARR has been filled; the cancel button and Escape close
         ' without it.
+        Call 작업완료()
+    End Sub
+
+    Private Sub 진행최대설정(ByVal n As Integer)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Integer)(AddressOf 진행최대설정), n)
+            Exit Sub
+        End If
+        Me.PBar1.Maximum = n
+    End Sub
+
+    Private Sub 작업완료()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf 작업완료))
+            Exit Sub
+        End If
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
