@@ -169,7 +169,7 @@ Partial Public Class frm최근거래가격표
                 ' Stored customer prices are looked up only when RV사용 is 1. Any other value goes
                 ' straight to the RV값 source.
                 If RV_사용 = 1 Then
-                    s2 = "SELECT 단가,M_MEMO FROM JAIGO WHERE ITEMCODE=? AND GCODE = ? ORDER BY SERL"
+                    s2 = "SELECT 단가,M_MEMO,미사용품목 FROM JAIGO WHERE ITEMCODE=? AND GCODE = ? ORDER BY SERL"
                     If (KIND = 22 Or KIND = 19 And config.cfgFJUNINP10 = 2) And DAECHE > 0 Then
                         sGCODE = "" & DAECHE & " "
                     Else
