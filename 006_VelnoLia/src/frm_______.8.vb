@@ -22,7 +22,7 @@ Partial Public Class frm최근거래가격표
         If cfgFJUNINP16A = 2 Then
             Dim s As String = drLEFT(sSQL2, sSQL2.Length - 1)
             sSQL1 = " FROM [거래처품목별단가설정] WHERE 품명코드 IN(" & s & ") "
-            sSQL2 = " AND 품명코드 IN(" & sSQL1
+            sSQL2 = " AND 품명코드 IN(SELECT 품명코드" & sSQL1 & ")"
         Else
             sSQL2 = " AND 품명코드 IN(" & drLEFT(sSQL2, sSQL2.Length - 1) & ")"
         End If
@@ -174,9 +174,13 @@ EndIf1:
                     ret_price = CDec((drv("총액") + drv("세액")) / drv("수량"))
                     rts = 0.0#
                 Else
-                    ' In every other case the summed 총액 is used as it stands, without dividing by
-                    ' 수량.
-                    ret_price = CDec(drv("총액"))
+                    ' In every other case the summed 총액 is divided by 수량 when 수량 is not
+                    ' zero.
+                    If drv("수량") <> 0 Then
+                        ret_price = CDec(drv("총액") / drv("수량"))
+                    Else
+                        ret_price = CDec(drv("총액"))
+                    End If
                     ' With cfgFVATREAD = 2, 총액 1000 and 세액 100 give rts = 0.1. A zero 총액 is
                     ' skipped to avoid dividing by zero.
                     If cfgFVATREAD = 2 AndAlso drv("총액") <> 0 Then
@@ -187,11 +191,6 @@ EndIf1:
                 End If
                 ' A matched row priced at zero does not stop the scan, so the next row in PRT
                 ' order is tried.
-                If ret_price <> 0 Then rtu = True : Exit For
-            End If
-            ' This runs for every row, matched or not. 총액 1000 and 세액 100 give 1.1.
-            If ((cfgFJUN_GUM = 4 And iQty = 0) Or iQty = 2) AndAlso drv("총액") <> 0 Then
-                ret_price = CDec((drv("총액") + drv("세액")) / drv("총액"))
                 If ret_price <> 0 Then rtu = True : Exit For
             End If
             drv = Nothing
