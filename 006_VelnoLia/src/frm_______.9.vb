@@ -83,6 +83,8 @@ Partial Public Class frm최근거래가격표
                     DA = New OleDbDataAdapter(SQL, CONN)
                     DT = New DataTable
                     DA.Fill(DT)
+                    DA.Dispose()
+                    CONN.Dispose()
                     If DT.Rows.Count > 0 Then
                         If NullToNum(DT.Rows(0)(eaFkVdCf4(1525066))) = 11 Then
                             ret_bigo = Me.FpS.Cells(rw, Me.rue.pos(eaFkVdCf4(1525080), True, True)).Text
