@@ -341,7 +341,7 @@ Public Class frm특별단가_대분류할인률
   Private Sub Fp대분류_EditChange(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles Fp대분류.EditChange
     Dim row As Integer
     row = Fps대분류.ActiveRowIndex
-    ' Any row with non-empty text in column 4 is inserted by 대분류거래처상세반영 on the next save.
+    ' Any row with non-empty text in column 4 is written by 대분류거래처상세반영 on the next save.
     Fps대분류.Cells(row, 4).Text = "<변경>"
     m대분류상세수정 = True
   End Sub
@@ -396,8 +396,8 @@ Public Class frm특별단가_대분류할인률
   End Sub
 
   ''' <summary>
-  ''' Inserts one 대분류_특별단가관리변환 row for mCust for every left-grid row marked in column 4, then clears
-  ''' the flag.
+  ''' Updates, or inserts when none exists, the 대분류_특별단가관리변환 row for mCust for every left-grid row marked
+  ''' in column 4, then clears the markers and the flag.
   ''' </summary>
   Private Sub 대분류거래처상세반영()
     Dim n As Integer, cmd As OleDbCommand, conn As OleDbConnection, createdate As Integer
@@ -415,27 +415,36 @@ Public Class frm특별단가_대분류할인률
         '테이블 업그레이드를 위해서
         createdate = drVAL(Fps대분류.Cells(n, 3).Text, True)
         cmd.Parameters("@vDJCODE").Value = Fps대분류.Cells(n, 0).Value
-        ' 상세여부 and 할인률 are always 0, and the edited column 2 text goes into 단가; for example,
-        ' "12.5" is stored as 12.5.
+        ' 상세여부 is always 0; with setting 25 the edited column 2 text goes into 단가 and 할인률 is 0,
+        ' otherwise into 할인률 and 단가 is 0; for example, "12.5" is stored as 12.5.
         cmd.Parameters("@vDETAIL").Value = 0
         cmd.Parameters("@vPANCUST").Value = mCust
-        cmd.Parameters("@vDJDANGA").Value = drVAL(Fps대분류.Cells(n, 2).Text, True)
-        cmd.Parameters("@vDJRATE").Value = 0
-        '테이블 업그레이드를 위해서
-        If createdate > 0 Then
-          cmd.CommandText = "Insert into 대분류_특별단가관리변환 (대분류코드,상세여부,거래처코드,단가,할인률,등록일자) " _
-                          & "select @vDJCODE,@vDETAIL,@vPANCUST,@vDJDANGA,@vDJRATE," & createdate
+        If cfg숫자("cfgPRICE_SELECTIVE", ":", "") = 25 Then
+          cmd.Parameters("@vDJDANGA").Value = drVAL(Fps대분류.Cells(n, 2).Text, True)
+          cmd.Parameters("@vDJRATE").Value = 0
         Else
-          cmd.CommandText = "Insert into 대분류_특별단가관리변환 (대분류코드,상세여부,거래처코드,단가,할인률) " _
-                          & "values (@vDJCODE,@vDETAIL,@vPANCUST,@vDJDANGA,@vDJRATE)"
+          cmd.Parameters("@vDJDANGA").Value = 0
+          cmd.Parameters("@vDJRATE").Value = drVAL(Fps대분류.Cells(n, 2).Text, True)
         End If
-        cmd.ExecuteNonQuery()
+        cmd.CommandText = "Update 대분류_특별단가관리변환 Set 대분류코드=@vDJCODE,상세여부=@vDETAIL,거래처코드=@vPANCUST,단가=@vDJDANGA,할인률=@vDJRATE " _
+                        & "where 대분류코드=@vDJCODE AND 거래처코드=@vPANCUST AND 상세여부=0"
+        If cmd.ExecuteNonQuery() = 0 Then
+          '테이블 업그레이드를 위해서
+          If createdate > 0 Then
+            cmd.CommandText = "Insert into 대분류_특별단가관리변환 (대분류코드,상세여부,거래처코드,단가,할인률,등록일자) " _
+                            & "select @vDJCODE,@vDETAIL,@vPANCUST,@vDJDANGA,@vDJRATE," & createdate
+          Else
+            cmd.CommandText = "Insert into 대분류_특별단가관리변환 (대분류코드,상세여부,거래처코드,단가,할인률) " _
+                            & "values (@vDJCODE,@vDETAIL,@vPANCUST,@vDJDANGA,@vDJRATE)"
+          End If
+          cmd.ExecuteNonQuery()
+        End If
+        Fps대분류.Cells(n, 4).Text = ""
       End If
     Next
 
     conn.Close()
-    ' Only the flag is reset, so the column 4 markers stay but are not read again until another
-    ' edit sets the flag.
+    ' Each written row's column 4 marker was cleared above, and the flag is reset here.
     m대분류상세수정 = False
   End Sub
 
@@ -455,6 +464,7 @@ Public Class frm특별단가_대분류할인률
     cmd.Parameters.Add("@vDANGA", OleDbType.Decimal)
     cmd.Parameters.Add("@vDETAIL", OleDbType.VarWChar, 255)
     cmd.Parameters.Add("@vDJDANGA", OleDbType.Decimal)
+    cmd.Parameters.Add("@vCODE", OleDbType.Integer)
 
     For n = 0 To fpS.RowCount - 1
 
@@ -462,7 +472,7 @@ Public Class frm특별단가_대분류할인률
         createdate = drVAL(fpS.Cells(n, fp유틸.pos("상세일자", True, True)).Text, True)
 
         cmd.Parameters("@vDJCODE").Value = 0
-        cmd.Parameters("@vCUSTCODE").Value = fpS.Cells(n, fp유틸.pos("거래처코드", True, True)).Value
+        cmd.Parameters("@vCUSTCODE").Value = NullToNum(fpS.Cells(n, fp유틸.pos("거래처코드", True, True)).Value)
         cmd.Parameters("@vPANCUST").Value = mCust
         ' The existing comments note that only 거래처상세단가 is the reference price; the rate is stored
         ' as shown.
@@ -470,6 +480,7 @@ Public Class frm특별단가_대분류할인률
         cmd.Parameters("@vDANGA").Value = drVAL(fpS.Cells(n, fp유틸.pos("거래처상세단가", True, True)).Text, True) '이것이 참조단가 즉 원단가다.
         cmd.Parameters("@vDETAIL").Value = fpS.Cells(n, fp유틸.pos("대분류거래처변환단가", True, True)).Text
         cmd.Parameters("@vDJDANGA").Value = drVAL(fpS.Cells(n, fp유틸.pos("변환단가", True, True)).Text, True)
+        cmd.Parameters("@vCODE").Value = drVAL(fpS.Cells(n, fp유틸.pos("대분류코드", True, True)).Text, True)
 
         ' 상세일자 is filled by fp_ButtonClicked; when it parses above zero, the update also stamps
         ' 대분류최근거래처상세반영일자 with that number.
@@ -477,10 +488,10 @@ Public Class frm특별단가_대분류할인률
           '테이블 업그레이드를 위해서
           cmd.CommandText = "Update 대분류_거래처변환단가 Set 참조단가코드=@vDJCODE,거래처코드=@vPANCUST,참조거래처코드=@vCUSTCODE,참조거래처할인률=@vDANGARATE,참조거래처단가=@vDANGA,대분류최근거래처상세반영내역=@vDETAIL,변환단가=@vDJDANGA " _
                           & ",대분류최근거래처상세반영일자=" & createdate _
-                          & " where 대분류코드=@vDJCODE AND 거래처코드=@vPANCUST AND 참조거래처코드=@vCUSTCODE"
+                          & " where 대분류코드=@vCODE AND 거래처코드=@vPANCUST"
         Else
           cmd.CommandText = "Update 대분류_거래처변환단가 Set 참조단가코드=@vDJCODE,거래처코드=@vPANCUST,참조거래처코드=@vCUSTCODE,참조거래처할인률=@vDANGARATE,참조거래처단가=@vDANGA,대분류최근거래처상세반영내역=@vDETAIL,변환단가=@vDJDANGA " _
-                          & "where 대분류코드=@vDJCODE AND 거래처코드=@vPANCUST AND 참조거래처코드=@vCUSTCODE"
+                          & "where 대분류코드=@vCODE AND 거래처코드=@vPANCUST"
         End If
         cmd.ExecuteNonQuery()
       End If
@@ -519,8 +530,8 @@ Public Class frm특별단가_대분류할인률
       fpS.Cells(i, fp유틸.pos("대분류명", True, True)).Text = drVW.Item("대분류명")
       fpS.Cells(i, fp유틸.pos("상세여부", True, True)).Text = drVW.Item("상세여부")
       fpS.Cells(i, fp유틸.pos("상세일자", True, True)).Text = drVW.Item("등록일자")
-      fpS.Cells(i, fp유틸.pos("거래처할인률", True, True)).Text = TRA(drVW.Item("단가"), xxPICPR, "", -1, -1)
-      fpS.Cells(i, fp유틸.pos("거래처상세단가", True, True)).Text = TRA(drVW.Item("할인률"), xxPICPR, "", -1, -1)
+      fpS.Cells(i, fp유틸.pos("거래처할인률", True, True)).Text = TRA(drVW.Item("할인률"), xxPICPR, "", -1, -1)
+      fpS.Cells(i, fp유틸.pos("거래처상세단가", True, True)).Text = TRA(drVW.Item("단가"), xxPICPR, "", -1, -1)
       drVW = Nothing
     Next
 
@@ -694,7 +705,8 @@ Public Class frm특별단가_대분류할인률
   ''' 대분류_거래처변환단가 with one Update.
   ''' </summary>
   Private Sub 최종매출특별단가변환실행()
-    Me.Cursor = Cursors.WaitCursor
+    Try
+    Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.WaitCursor))
     Dim adp As OleDbDataAdapter, adpCB As OleDbCommandBuilder, conn As OleDbConnection
     Dim v거래처 As Integer, col As DataColumn, dt변환 As DataTable
     Dim i As Integer, v대분류 As Integer, drW As DataRow, n변경 As Integer
@@ -739,9 +751,9 @@ Public Class frm특별단가_대분류할인률
     F최종매출단가만들기("최종매출단가 산정")
     ' Resets the bar to the result count for the merge loop; F최종매출단가만들기 had set it to its own
     ' source row count.
-    PBar1.Maximum = m최종매출_대분류거래처변환단가.Rows.Count
+    Me.Invoke(New MethodInvoker(Sub() PBar1.Maximum = m최종매출_대분류거래처변환단가.Rows.Count))
     m진행수 = 0
-    Me.Cursor = Cursors.Arrow
+    Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Arrow))
     n변경 = 0
     For i = 0 To m최종매출_대분류거래처변환단가.Rows.Count - 1
       m진행안내 = "특별단가 변환 " & i + 1 & " / " & m최종매출_대분류거래처변환단가.Rows.Count & "..."
@@ -775,6 +787,11 @@ Public Class frm특별단가_대분류할인률
     Next
     m진행안내 = "변경자료 " & n변경 & " 건"
     adp.Update(dt변환)
+    Catch ex As Exception When Not TypeOf ex Is System.Threading.ThreadAbortException
+      m최종매출유무 = True
+      MsgBox(ex.Message, MsgBoxStyle.OkOnly, "최종매출특별단가변환")
+      Exit Sub
+    End Try
     ' Tells Timer1_Tick to stop the timer and re-enable the button on its next tick.
     m최종매출유무 = True
     MsgBox("최종매출특별단가 변환이 끝났습니다.")
@@ -808,7 +825,7 @@ Public Class frm특별단가_대분류할인률
     Dim arrList As ArrayList
     arrList = New ArrayList
     Dim j As Integer, v품목1 As Integer, v품목2 As Integer, r1 As Integer, r2 As Integer, drW As DataRow
-    PBar1.Maximum = dt.Rows.Count
+    Me.Invoke(New MethodInvoker(Sub() PBar1.Maximum = dt.Rows.Count))
     m진행수 = 0
     For r1 = 0 To dt.DefaultView.Count - 1   '페리컬에서 데이타뷰수만큼
       m진행안내 = c진행안내서문 & " 자료 " & r1 + 1 & " / " & dt.Rows.Count & "..."
