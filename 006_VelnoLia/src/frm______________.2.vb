@@ -112,6 +112,7 @@ Partial Public Class frm거래표_메일_문자_일반용지
 
                 PreView.p문서명 = p문서명
 				PreView.ShowDialog()
+				PreView.Dispose()
 
 			Else
 				PrtDlg.Document = PD
@@ -151,6 +152,7 @@ Partial Public Class frm거래표_메일_문자_일반용지
             PreView.p이메일거래처 = p이메일거래처
             PreView.p문서명 = p문서명
             PreView.ShowDialog()
+            PreView.Dispose()
         ElseIf is문자발송 Then
             Dim PreView = New frmPREVIEW
             If util.F프린터체크(거래표선택프린터) Then
@@ -168,6 +170,7 @@ Partial Public Class frm거래표_메일_문자_일반용지
             PreView.p문서명 = "거래표(문자)"
             PreView.p지점이동공급자 = p지점이동공급자
             PreView.ShowDialog()
+            PreView.Dispose()
         End If
     End Sub
 
