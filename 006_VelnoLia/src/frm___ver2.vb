@@ -522,6 +522,7 @@ Public Class frm거래표_4등분농수산
         End If
 
         ar페이지 = New ArrayList
+        ar페이지용 = New ArrayList
 
         Dim x As Integer
         Dim y As Integer
@@ -594,7 +595,10 @@ Public Class frm거래표_4등분농수산
     End Sub
 
     Private Sub aDoc_EndPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles aDoc.EndPrint
-
+        If bm_stamp IsNot Nothing Then
+            bm_stamp.Dispose()
+            bm_stamp = Nothing
+        End If
     End Sub
 
     Private Sub aDoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles aDoc.PrintPage
