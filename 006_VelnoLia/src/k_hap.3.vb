@@ -288,8 +288,8 @@ Partial Public Class k_hap
                         .Cells(i, 12).ColumnSpan = 3
                     Next i
                 Else
-                    .Cells(36, 1).Text = SUBS(.Cells(34, 1).Text, 2, 10000000)
-                    .Cells(22, 10).Text = STRT(.Cells(20, 10).Text, " (면세포함)", "")
+                    .Cells(36, 1).Text = SUBS(.Cells(36, 1).Text, 2, 10000000)
+                    .Cells(22, 10).Text = STRT(.Cells(22, 10).Text, " (면세포함)", "")
                     For i = 29 To 33
                         .Cells(i, 12).Text = ""
                         .Cells(i, 12).ColumnSpan = 3
@@ -407,5 +407,6 @@ Partial Public Class k_hap
         aaa.autoCenter = True
         aaa.is중간범위인쇄 = True
         aaa.ShowDialog()
+        aaa.Dispose()
     End Sub
 End Class
