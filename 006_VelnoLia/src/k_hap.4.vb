@@ -363,6 +363,7 @@ Partial Public Class k_hap
         preview.autoCenter = True
         preview.is중간범위인쇄 = True
         preview.ShowDialog()
+        preview.Dispose()
     End Sub
 
 End Class
