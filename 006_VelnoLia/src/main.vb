@@ -71,7 +71,7 @@ Partial Public Class Desk용지택배승인
                 FpS.Cells(n, fpU.pos(29, True, True)).Text = "" : FpS.Cells(n, fpU.pos(30, True, True)).Text = .Item(21)
                 LC = NullToStr(.Item(22)) : LD = NullToStr(.Item(23)) : LE = NullToStr(.Item(33)) : LF = NullToStr(.Item(24)) : LG = NullToStr(.Item(27)) : LH = NullToStr(.Item(28)) : LC = StrIF(LC = "", "우편번호 ", LC) : LD = StrIF(LD = "", "주소 ", LD) : LE = StrIF(LE = "", "수취인 ", LE) : If LH = "6" Then FpS.Cells(n, fpU.pos(31, True, True)).Value = True Else FpS.Cells(n, fpU.pos(31, True, True)).Value = False
                 FpS.Cells(n, fpU.pos(32, True, True)).Text = NullToStr(.Item(26)) : FpS.Cells(n, fpU.pos(34, True, True)).Text = NullToStr(.Item(29))
-                If drLEFT(LF, 3) = "디마" Or drLEFT(LF, 2) = "종디" Or drLEFT(LF, 3) = "전디" Or drLEFT(LF, 6) = "발송대행" Or drLEFT(LF, 4) = "F-mail" Then FpS.Cells(n, fpU.pos(36, True, True)).BackColor = Color.Yellow Else FpS.Cells(n, fpU.pos(36, True, True)).BackColor = Color.White
+                If drLEFT(LF, 3) = "디마" Or drLEFT(LF, 2) = "종디" Or drLEFT(LF, 3) = "전디" Or drLEFT(LF, 6) = "발송대행" Or drLEFT(LF, 6) = "F-mail" Then FpS.Cells(n, fpU.pos(36, True, True)).BackColor = Color.Yellow Else FpS.Cells(n, fpU.pos(36, True, True)).BackColor = Color.White
                 FpS.Cells(n, fpU.pos(37, True, True)).Text = NullToStr(.Item(25))
                 FpS.Cells(n, fpU.pos(38, True, True)).Text = NullToStr(.Item(32)) : FpS.Cells(n, fpU.pos(40, True, True)).Text = TRA(NullToNum(.Item(35)), "", "", -1, -1)
                 I8000 += NullToNum(.Item(36)) : FpS.Cells(n, fpU.pos(41, True, True)).Text = NullToStr(.Item(5)) : FpS.Cells(n, fpU.pos(42, True, True)).Text = NullToStr(.Item(37))
