@@ -71,6 +71,7 @@ Partial Public Class Desk전자충전관리
         ' From this point every exit closes cnn itself: the duplicate exit, the Catch block and
         ' the normal end.
         cnn.Open()
+        Try
 
         ' A duplicate is any existing T전자계산서 row whose VAT번호 equals the current ipm.VAT. The
         ' message reports the 상태 of the first matching row through VatUtil.P전자계산서상태.
@@ -145,7 +146,7 @@ Partial Public Class Desk전자충전관리
         Dim COMPNO As String = config.svCOMPNO
         ' Values are assigned by parameter name. A name that was not added above throws when it is
         ' looked up.
-        sCMD.Parameters("@사업자번호").Value = ipm.입금일자4자리DOT
+        sCMD.Parameters("@사업자번호").Value = VatUtil.sv공급자대체("사업자번호", "", COMPNO, False, Nothing)
         sCMD.Parameters("@구분").Value = ipm.dNo
         sCMD.Parameters("@순번").Value = ipm.입금일자4자리DOT
         sCMD.Parameters("@담당자코드").Value = ipm.V고객코드
@@ -221,7 +222,6 @@ Partial Public Class Desk전자충전관리
         sCMD.Parameters("@담당자 전화번호").Value = 0
         sCMD.Parameters("@담당자 이메일주소").Value = 0
         sCMD.Parameters("@결제방법").Value = VatUtil.sv공급자대체("담당자", "", COMPNO, True, Nothing)
-        Try
             sCMD.CommandText = "INSERT INTO `T전자계산서` (`공급자사업자등록번호`,`@순번`,`@작성년`,`@작성월`,`@작성일`,`@구분`,`@담당자코드`,`@거래처코드`,`@합계금액`,`@세액`,`@비고`,`@거래처사업자등록번호`,`@거래처사업자등록번호2`,`@거래처상호2`," &
                 "`@거래처대표자성명`,`@거래처업태`,`@거래처품목명`,`@거래처주소`,`@거래처주소2`,`@거래처메일주소`,`@공급자대표자명`,`@공급자종사업장번호`,`@공급자로그인ID`" &
                 ",`@거래처상호`,`@품목1`,`@규격1`,`@수량1`,`@단가1`,`@금액1`,`@세액1`,`@비고1`,`@세액정보1`,`@품목2`,`@규격2`,`@수량2`,`@단가2`,`@금액2`,`@세액2`,`@비고2`,`@세액정보2`,`@품목3`,`@규격3`,`@수량3`,`@단가3`,`@금액3`" &
