@@ -124,9 +124,9 @@ Public Class JSON
             ObjectString = ColumnString
             returnStringBuilder.Append("{")
             For intColumn As Int32 = 0 To Dt.Columns.Count - 1
-                ' The search text is the column's ToString, then its index, then a closing quote,
+                ' The search text is the column's caption, then its index, then a closing quote,
                 ' for example Age1 followed by a quote. A DBNull cell turns into an empty string.
-                ObjectString = ObjectString.Replace(Dt.Columns(intColumn).ToString & intColumn.ToString & """", Dt.Rows(intRow)(intColumn).ToString)
+                ObjectString = ObjectString.Replace(data_pair(intColumn) & intColumn.ToString & """", Dt.Rows(intRow)(intColumn).ToString.Replace("\", "\\").Replace("""", "\""") & """")
             Next
             returnStringBuilder.Append(ObjectString & "},")
         Next
