@@ -171,6 +171,7 @@ Public Class clsDeliveryPrt
         Dim pri As String
         Dim j As Integer
         Dim gum As Decimal
+        Dim bHeader As Boolean
         Dim iPrtCnt As Integer
         Dim pd As New clsMiniPrinter
         If pd.OpenPrt = True Then
@@ -216,6 +217,7 @@ Public Class clsDeliveryPrt
             ' pass over the rows feeds both the chosen layout and the running total.
             If SetInfo.DVPrintDetail = True Or SetInfo.DVPrintList = True Or SetInfo.DVPrintGUM = True Then
                 gum = 0
+                bHeader = False
                 For i = 0 To m_dt.Rows.Count - 1
                     ' Only cash-sale and credit-sale rows are printed and summed; rows of any
                     ' other kind are skipped entirely.
@@ -239,9 +241,10 @@ Public Class clsDeliveryPrt
                         ' Because of the ElseIf, the detail layout wins when both the detail
                         ' and list flags are set.
                         If SetInfo.DVPrintDetail = True Then
-                            ' The header depends on row index 0, so it prints only when the
-                            ' table's first row passes the kind filter.
-                            If i = 0 Then
+                            ' The header prints once, before the first row that passes the
+                            ' kind filter.
+                            If bHeader = False Then
+                                bHeader = True
                                 pd.PrintHLine()
                                 ' The widths 15+8+6+11 add up to the 40-column line width.
                                 ' Each item then prints its description on its own 40-wide
@@ -260,7 +263,8 @@ Public Class clsDeliveryPrt
                             ' to the total.
                             pd.PrintLine(ModCommon.NumStr(m_dt.Rows(i)("판매가") + m_dt.Rows(i)("부가세")), 11, 1)
                         ElseIf SetInfo.DVPrintList = True Then
-                            If i = 0 Then
+                            If bHeader = False Then
+                                bHeader = True
                                 pd.PrintHLine()
                                 pd.Print("품  명", 34, 0)
                                 pd.PrintLine("수량", 6, 1)
