@@ -2,7 +2,7 @@ Module modMessage
     ''' <summary>
     ''' Label that every message is written to. It is set only by MakeMessage, so both properties
     ''' throw NullReferenceException if they run before MakeMessage, or after MakeMessage returned
-    ''' early because G_HIDE_MESSAGE was set.
+    ''' early because G_HIDE_MESSAGE was set and the flag was cleared afterwards.
     ''' </summary>
     Private mMsg As Label
     ''' <summary>
@@ -77,10 +77,11 @@ Module modMessage
 
     ''' <summary>
     ''' Used by assignment, as in ErrorMessage = eMsg.계산실패. The stored text is shown as is, with no
-    ''' String.Format step. Unlike InfoMessage, it does not check G_HIDE_MESSAGE.
+    ''' String.Format step. Like InfoMessage, it does nothing while G_HIDE_MESSAGE is set.
     ''' </summary>
     Public WriteOnly Property ErrorMessage() As eMsg
         Set(ByVal value As eMsg)
+            If G_HIDE_MESSAGE Then Exit Property
             mMsg.Font = New System.Drawing.Font("돋움", 9, FontStyle.Bold, GraphicsUnit.Point)
             mMsg.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
             mMsg.ForeColor = Color.Red
