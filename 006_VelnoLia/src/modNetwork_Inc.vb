@@ -278,14 +278,14 @@ Partial Public Class C카드단말기
     '제어코드로 변환
     Public Function 제어_변환(Data As String) As String
 
-        ' Each character becomes the hex text of Hex(Asc(...)), concatenated, so "12" gives
+        ' Each character becomes the hex text of Hex(Asc(...)), at least two digits, concatenated, so "12" gives
         ' "3132". Asc can return a negative value for a double-byte character; its Hex has eight
         ' digits starting with FFFF, and only the low four are kept.
         Dim 변환문자열 As String = ""
         Dim 체크값 As String
 
         While Data.Length > 0
-            체크값 = Hex(Asc(Data.Substring(0, 1).ToString))
+            체크값 = Hex(Asc(Data.Substring(0, 1).ToString)).PadLeft(2, "0"c)
             If 체크값.Length = 8 Then
                 If 체크값.Substring(0, 4) = "FFFF" Then
                     체크값 = 체크값.Substring(4, 4)
@@ -389,7 +389,7 @@ Partial Public Class C카드단말기
     Private Function Get2000년도(s년도 As String) As String
         ' Same cleaning as Get1900년도 with "20", so "'31년" gives "2031".
         Dim s값 As String = Replace(Replace(Replace(s년도, Chr(39), ""), "년", ""), "월", "").ToString.Trim
-        If s값.Substring(0, 2) = "20" Then
+        If s값.Length >= 4 AndAlso s값.Substring(0, 2) = "20" Then
             Return s값.Substring(0, 4).ToString
         Else
             Return "20" + s값.Substring(0, 2).ToString
@@ -397,12 +397,12 @@ Partial Public Class C카드단말기
     End Function
 
     Private Function ByteSubString(sText As String, nStart As Integer, nLength As Integer) As String
-        ' Encodes in euc-kr and decodes the first nLength bytes. If re-encoding that text gives a
+        ' Encodes in euc-kr and decodes nLength bytes from nStart. If re-encoding that text gives a
         ' different byte count, the cut split a two-byte character, so one extra byte is read from
         ' nStart.
         Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("euc-kr")
         Dim bytes As Byte() = enc.GetBytes(sText)
-        Dim 임시 As String = enc.GetString(bytes, 0, nLength)
+        Dim 임시 As String = enc.GetString(bytes, nStart, nLength)
         Dim bytes2 As Integer = enc.GetBytes(임시).Length
 
         If (nLength = bytes2) Then
