@@ -9,7 +9,7 @@ Imports FarPoint.Win
 ''' the buttons recoloured through F버튼색상처리, and slots 2 to 11 become a SheetSkin on the fps grid.
 ''' F사용자컬러읽기 parses a pipe-separated string held in cfg색깔자료, taken either from the configuration or
 ''' from a theme preset. Saving writes the colours back in that same format and sets shared config
-''' values, while cancelling only closes the form.
+''' values, while cancelling puts back the shared skin and window colours.
 ''' </summary>
 Public Class myColor
     Dim cfg색이름 As String
@@ -31,6 +31,12 @@ Public Class myColor
     ''' "화면" setting.
     ''' </summary>
     Dim 바탕색을버튼색바탕색즉일치여부 As Integer
+    ''' <summary>
+    ''' The shared skin and window colours as they were when the form was made; bt취소 puts them back.
+    ''' </summary>
+    Dim 원래스킨 As SheetSkin = YellowSkin
+    Dim 원래메뉴바탕색 As Color = config.cfg메뉴바탕색
+    Dim 원래가변창바탕색 As Color = config.cfg가변창바탕색
 
     Private Sub myColor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cb항목.DataSource = New String() {"메뉴 바탕색", "창 바탕색", "창조형(3D) 테두리 밝은부분", _
@@ -71,7 +77,8 @@ Public Class myColor
                 p색깔(i) = F컬러변환(색깔이름(i), p색깔default(i))
             Next
             ' The preview skin and the two window colours go into the shared YellowSkin and config
-            ' values before any save, and cancelling does not restore them.
+            ' values before any save (Initial reads the user's colours this way); bt취소 puts back
+            ' the values they had when the form was made.
             YellowSkin = F사용자옵션()
             config.cfg메뉴바탕색 = p색깔(0)
             config.cfg가변창바탕색 = p색깔(1)
@@ -110,8 +117,11 @@ Public Class myColor
     End Sub
 
     Private Sub bt취소_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt취소.Click
-        ' Nothing is written here, but values already pushed to config by the previews and by the
-        ' checkbox handler stay in effect.
+        ' The skin and the two window colours that the previews wrote go back to their values from
+        ' when the form was made; the checkbox flag, written at each toggle, stays.
+        YellowSkin = 원래스킨
+        config.cfg메뉴바탕색 = 원래메뉴바탕색
+        config.cfg가변창바탕색 = 원래가변창바탕색
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
