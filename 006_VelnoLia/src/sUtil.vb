@@ -4,12 +4,12 @@ Module sUtil
 
     ''' <summary>
     ''' Declares the kernel32 SetProcessWorkingSetSize entry point; the empty body never runs,
-    ''' because calls go to the native function with all three arguments passed as Integer.
+    ''' because calls go to the native function with all three arguments passed as IntPtr.
     ''' </summary>
     <System.Runtime.InteropServices.DllImport("kernel32.dll", EntryPoint:="SetProcessWorkingSetSize", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> _
-    Public Function SetProcessWorkingSetSize(ByVal hProcess As Integer, _
-     ByVal dwMinimumWorkingSetSize As Integer, _
-     ByVal dwMaximumWorkingSetSize As Integer) As Integer
+    Public Function SetProcessWorkingSetSize(ByVal hProcess As IntPtr, _
+     ByVal dwMinimumWorkingSetSize As IntPtr, _
+     ByVal dwMaximumWorkingSetSize As IntPtr) As Integer
 
     End Function
     ''' <summary>
