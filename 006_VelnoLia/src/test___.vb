@@ -21,7 +21,7 @@ Public Class test유투브
         End If
 
 
-        web.Document.Write(s)
+        web.DocumentText = s
 
 
     End Sub
