@@ -50,10 +50,10 @@ Partial Module util
     Public Function MONTHCH2(ByVal MMON As String, Optional ByVal GIHO As String = "") As String
         Dim XDATE As Date
 
-        ' Only the first five characters of MMON are used, and "-01" is appended so that CTOD
+        ' Only the first seven characters of MMON are used, and "-01" is appended so that CTOD
         ' receives a first-of-month date.
-        XDATE = CTOD(drLEFT(MMON, 5) & "-01")
-        XDATE = XDATE.AddMonths(IIf(GIHO = "DECREASE", 1, -1))
+        XDATE = CTOD(drLEFT(MMON, 7) & "-01")
+        XDATE = XDATE.AddMonths(IIf(GIHO = "DECREASE", -1, 1))
 
         ' The result always has the yyyy-MM form, whatever day or time XDATE carries.
         Return Format(XDATE, "yyyy-MM")
@@ -288,7 +288,7 @@ Partial Module util
         Dim cHANNUM As String
         Dim cHANBEF As String
 
-        cNUMBTMP = "万千百十"
+        cNUMBTMP = "一二三四五六七八九"
         ' The number is left-padded with zeros to twelve characters and then read as three groups
         ' of four digit positions.
         cNUMTMP = PSTR(pNUM)
@@ -336,9 +336,9 @@ Partial Module util
             If iCHKCOM = True Then
                 Select Case iGROUP
                     Case 1
-                        cHANNUM = cHANNUM & "万"
-                    Case 2
                         cHANNUM = cHANNUM & "億"
+                    Case 2
+                        cHANNUM = cHANNUM & "万"
                 End Select
                 iCHKCOM = False
             End If
