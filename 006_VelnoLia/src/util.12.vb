@@ -35,7 +35,7 @@ Partial Module util
                 Try
                     Dim fooIP = GetNtpServerAddress()
                     Dim ipep = New System.Net.IPEndPoint(fooIP, 123)
-                    Dim s = New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Dgram, System.Net.Sockets.ProtocolType.Udp)
+                    Using s As New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Dgram, System.Net.Sockets.ProtocolType.Udp)
 
                     ' Without a timeout, Receive could block forever on a silent server. With 3000
                     ' ms, a dead server throws, and the loop moves on to the next attempt.
@@ -85,6 +85,7 @@ Partial Module util
                     d += TimeSpan.FromTicks(milliseconds * TimeSpan.TicksPerMillisecond)
 
                     Return If(utc, d, d.ToLocalTime())
+                    End Using
                 Catch ex As System.Exception
                     ' This was not NTP server or this network reported problems (try another)
                 End Try
@@ -190,9 +191,9 @@ Public Class UtilTip
     ''' <summary>
     ''' Returns the number of wave output devices. PlayWav treats zero as meaning no sound hardware.
     ''' </summary>
-    Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Long
+    Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Integer
     ' Declare the PlaySound API function: lpszName is the name of the .wav file
-    Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+    Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As IntPtr, ByVal dwFlags As Integer) As Integer
 
     ' Constants
     Public Const SND_APPLICATION = &H80
@@ -211,7 +212,7 @@ Public Class UtilTip
         If waveOutGetNumDevs() > 0 Then ' if there's a sound card in the computer
             ' SND_NODEFAULT flag prevents the default sound if it cannot locate the
             ' file you specify.
-            PlaySound("C:\WINDOWS\Media\changes.wav", 0, SND_FILENAME Or SND_NODEFAULT)
+            PlaySound("C:\WINDOWS\Media\changes.wav", IntPtr.Zero, SND_FILENAME Or SND_NODEFAULT)
         Else ' if no sound is available...
             ' Fallback without a sound device: four beeps, for i = 0 to 3.
             For i = 0 To 3 ' Beep four times
@@ -257,14 +258,16 @@ Public Class UtilTip
     Public Sub ImageWebDownload()
 
         ' To download files from web sites you can use the WebClient object
-        Dim Client As New System.Net.WebClient
+        Using Client As New System.Net.WebClient
         ' You can read a Web file by using the WebClient's OpenRead method
-        Dim pic As PictureBox
+        Dim pic As New PictureBox
         ' OpenRead blocks until the response begins and raises WebException on network or HTTP
         ' failure.
-        Dim r As IO.Stream = Client.OpenRead("http://news.bbc.co.uk/nol/shared/img/bbc_news_120x60.gif")
+        Using r As IO.Stream = Client.OpenRead("http://news.bbc.co.uk/nol/shared/img/bbc_news_120x60.gif")
         pic.Image = Bitmap.FromStream(r)
         r.Close() ' Close the Stream as we have done with it
+        End Using
+        End Using
     End Sub
 
 
@@ -338,7 +341,7 @@ Public Class UtilTip
         Dim ip As Net.IPAddress = Net.Dns.Resolve(server).AddressList(0)
         Dim iep As New Net.IPEndPoint(ip, 80)
 
-        Dim s As New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
+        Using s As New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
         s.Connect(iep)
         If s.Connected = False Then
             Console.WriteLine("Connection Error")
@@ -366,6 +369,7 @@ Public Class UtilTip
         s.Shutdown(Net.Sockets.SocketShutdown.Both)
         s.Close()
         Console.WriteLine(strresult)
+        End Using
 
     End Sub
 
@@ -409,7 +413,7 @@ Public Class UtilTip
             End If
         Catch ex As System.Exception
             ' Use Original Default printer.
-            oNetwork.SetDefaultPrinter(strOriginalDefaultPrinterName)
+            If oNetwork IsNot Nothing Then oNetwork.SetDefaultPrinter(strOriginalDefaultPrinterName)
             ' Also covers a failed InputBox or COM call. The restore is attempted with whatever
             ' name was saved.
             Return False
