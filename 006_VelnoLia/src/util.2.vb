@@ -37,7 +37,7 @@ Partial Module util
         ' and success is reported without waiting for or checking the process.
         If File.Exists(csEXE_PATH) Then
 
-            Process.Start(csEXE_PATH, cFile)
+            Process.Start(csEXE_PATH, """" & cFile & """")
 
             Return True
 
@@ -57,7 +57,7 @@ Partial Module util
         Catch ex As Exception
             If File.Exists("C:\Program Files\Microsoft Office\Office\EXCEL.EXE") = True Then
 
-                Process.Start("C:\Program Files\Microsoft Office\Office\EXCEL.EXE", cFile)
+                Process.Start("C:\Program Files\Microsoft Office\Office\EXCEL.EXE", """" & cFile & """")
 
                 Return True
 
@@ -669,11 +669,11 @@ DISPLAY_FONT:
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Return False
+            Finally
+                Connection.Close()
+                Command.Dispose()
+                Connection.Dispose()
             End Try
-
-            Connection.Close()
-            Command.Dispose()
-            Connection.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Return False
