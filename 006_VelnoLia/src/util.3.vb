@@ -3,7 +3,7 @@ Partial Module util
     '///////////////////////////////////////////////////////////
     ' 기능  : String 에서 <tag와 /tag 포함 그사이의 문자열 제거
     Public Function DelTag(ByRef pSTR As String) As String
-        ' Cuts from the first "<" through the position drAT reports for the first "/>", but only
+        ' Cuts from the first "<" through the end of the first "/>", but only
         ' when that "<" comes before it. Positions are used as 1-based, with 0 meaning not found.
         ' The cut then repeats until no such ordered pair is left.
         Dim nStar1, nStar2 As Integer
@@ -12,7 +12,7 @@ Partial Module util
         nStar2 = drAT("/>", pSTR, False)
 
         If nStar1 > 0 And nStar2 > 0 And nStar2 > nStar1 Then
-            pSTR = SUBS(pSTR, 1, (nStar1 - 1)) + SUBS(pSTR, nStar2 + 1, 10000000)
+            pSTR = SUBS(pSTR, 1, (nStar1 - 1)) + SUBS(pSTR, nStar2 + 2, 10000000)
             ' The recursive call's return value is not used. This works only because pSTR is
             ' ByRef, so each pass rewrites the caller's string and the final Return hands back the
             ' fully cut text.
@@ -72,6 +72,7 @@ Partial Module util
             vFont += StrIF(.Bold, "b", "")
             vFont += StrIF(.Strikeout, "s", "")
         End With
+        font_Default.Dispose()
         ' The padding to 30 lets vFont be compared as a whole string with the padded pl폰트 entries.
         vFont = ASPACE(vFont, 30)
 
