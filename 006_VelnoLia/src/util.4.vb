@@ -73,7 +73,7 @@ Partial Module util
         Dim n문자길이 As Integer = n문자.Length
         Dim n제거길이 As Integer = STRT(n문자, p검색문자, "").Length
 
-        Return n문자길이 - n제거길이
+        Return (n문자길이 - n제거길이) \ p검색문자.Length
     End Function
 
     ''' <summary>
