@@ -449,7 +449,7 @@ Partial Module util
 
     Function F인터넷시각정보() '사용하지 않음 
         Try
-            Dim TCLNT As TcpClient = New TcpClient()
+            Using TCLNT As TcpClient = New TcpClient()
             ' Port 13 is the standard daytime service, which sends the current time as plain text.
             TCLNT.Connect(System.Net.IPAddress.Parse(암호해독("9F3397BE56B5E51EEE")), 13)
             If Not (TCLNT.Connected) Then
@@ -464,11 +464,12 @@ Partial Module util
                 ' Takes the text after the first carriage return and splits it on spaces into at
                 ' most three parts. The first two parts are read as a date and a time.
                 Dim sstr() As String = Split(Split(RetStr, Chr(13), 2)(1), " ", 3)
-                TimeVal = CDate(CStr(CDate(sstr(0))) + CStr(CDate(sstr(1))))
+                TimeVal = CDate(CStr(CDate(sstr(0))) + " " + CStr(CDate(sstr(1))))
                 ' The parsed time is moved forward by nine hours before it is shown.
                 TimeVal = DateAdd(DateInterval.Hour, 9, TimeVal)
                 MsgBox(TimeVal)
             End If
+            End Using
         Catch ex As Exception
             ' Any connection, parse or conversion failure shows a decrypted warning instead of a
             ' time.
