@@ -26,11 +26,11 @@ Partial Module util
             If nST + CNT >= pSTART Then
                 TMP += CNT
 
-                ' When the width passes pEA, the crossing character is still appended and returned
-                ' with the rest. If the text ends first, whatever has been collected is returned,
-                ' possibly "".
+                ' When the width passes pEA, the crossing character is left out and the text
+                ' collected before it is returned. If the text ends first, whatever has been
+                ' collected is returned, possibly "".
                 If TMP > pEA Then
-                    Return prtSUBS & pTEM.Substring(i, 1)
+                    Return prtSUBS
                 ElseIf TMP = pEA Then
                     prtSUBS &= pTEM.Substring(i, 1)
                     Return prtSUBS
@@ -293,10 +293,10 @@ Partial Module util
         IMSI = STRT(대표자_상호, "_", "")
         xxA = drSPLIT(IMSI, " ", 0, 1000)
 
-        ' Example: "A B" gives " ((field ='A' and field='B')". Single quotes inside the values are
+        ' Example: "A B" gives " ((field ='A' or field='B')". Single quotes inside the values are
         ' doubled. The fallback uses the whole normalised name, underscores included.
         If xxA.Length = 2 And xxA(0).Length > 0 Then
-            xxB = New String() {" ((" & field & " ='", STRT(xxA(0), "'", "''"), "' and " & field & "='", STRT(xxA(1), "'", "''"), "')"}
+            xxB = New String() {" ((" & field & " ='", STRT(xxA(0), "'", "''"), "' or " & field & "='", STRT(xxA(1), "'", "''"), "')"}
         Else
             xxB = New String() {" ((" & field & " ='", STRT(대표자_상호, "'", "''"), "')"}
         End If
