@@ -60,10 +60,10 @@ Partial Module util
         End If
 
         ' This is reached only when the space option did not return. For a zero value with STAR
-        ' "N", the result is built by REPL from STAR and the picture length, so no digits are
+        ' "N", the result is a blank field of the picture length, so no digits are
         ' formatted.
         If STAR = "N" And NUM = 0 Then '-> STAR = "N" 일 경우에만 별표대신 저장
-            TRA = REPL(STAR, LEN(PIC))
+            TRA = SPACE(LEN(PIC))
             Exit Function
 
         End If
@@ -751,12 +751,12 @@ Partial Module util
     End Sub
 
     Function is짝수(ByVal cNum As Decimal) As Boolean
-        is짝수 = drMOD(cNum, 2) <> 0 OrElse True
+        is짝수 = drMOD(cNum, 2) = 0
     End Function
 
     ''' <summary>
     ''' Text that IsNumeric rejects, including an empty string or Nothing, gives 0; accepted text is
-    ''' then read with Val.
+    ''' then read with CDbl.
     ''' </summary>
     Function drVAL진짜숫자(ByVal nSTR As String) As Double
         '--------------------------------------------'
@@ -767,7 +767,7 @@ Partial Module util
             Return 0
         End If
 
-        Return Val(nSTR)
+        Return CDbl(nSTR)
     End Function
     ''' <summary>
     ''' Truncates toward zero: 2.7 gives 2 and -2.7 gives -2, because negatives are truncated on
