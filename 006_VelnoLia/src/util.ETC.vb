@@ -118,18 +118,17 @@ Partial Module util
         ' A new command on the same open connection starts the insert with a clean parameter list;
         ' the check query's four parameters are not carried over.
         cmd = ConnHost.CreateCommand
-        cmd.Parameters.Add("@writer", OleDb.OleDbType.VarChar, 50)
-        cmd.Parameters.Add("@writera", OleDb.OleDbType.VarChar, 50)
-        cmd.Parameters.Add("@content", OleDb.OleDbType.VarChar, 3000)
-        cmd.Parameters.Add("@contenta", OleDb.OleDbType.VarChar, 3000)
         cmd.Parameters.Add("@상호", OleDb.OleDbType.VarChar, 50)
         cmd.Parameters.Add("@사업자등록번호", OleDb.OleDbType.VarChar, 50)
         cmd.Parameters.Add("@전화번호", OleDb.OleDbType.VarChar, 50)
         cmd.Parameters.Add("@CPU", OleDb.OleDbType.VarChar, 50)
-        cmd.Parameters.Add("@state", OleDb.OleDbType.VarChar, 50)
+        cmd.Parameters.Add("@writer", OleDb.OleDbType.VarChar, 50)
+        cmd.Parameters.Add("@writera", OleDb.OleDbType.VarChar, 50)
+        cmd.Parameters.Add("@content", OleDb.OleDbType.VarChar, 3000)
+        cmd.Parameters.Add("@contenta", OleDb.OleDbType.VarChar, 3000)
         cmd.Parameters.Add("@처리예정일", OleDb.OleDbType.VarChar, 50)
         cmd.Parameters.Add("@신청년월", OleDb.OleDbType.VarChar, 50)
-        cmd.Parameters.Add("@예비", OleDb.OleDbType.VarChar, 50)
+        cmd.Parameters.Add("@state", OleDb.OleDbType.VarChar, 50)
         cmd.Parameters.Add("@시리얼번호", OleDb.OleDbType.Integer, 50)
         cmd.Parameters.Add("@국세청설정", OleDb.OleDbType.VarChar, 50)
         cmd.Parameters.Add("@CLIPIMAGE", OleDb.OleDbType.Binary)
@@ -145,14 +144,13 @@ Partial Module util
         cmd.Parameters("@state").Value = stat
         cmd.Parameters("@처리예정일").Value = ""
         cmd.Parameters("@신청년월").Value = ""
-        cmd.Parameters("@예비").Value = ""
         cmd.Parameters("@시리얼번호").Value = 0
         cmd.Parameters("@국세청설정").Value = ""
 
         If is캡쳐화면전송 Then
             cmd.Parameters("@CLIPIMAGE").Value = tmpBlob
         Else
-            cmd.Parameters("@CLIPIMAGE").Value = Nothing
+            cmd.Parameters("@CLIPIMAGE").Value = DBNull.Value
         End If
 
         ' Only an exact "처리완료" sets 처리예정일 from StrGetDate, the same value as 일자. Any other state,
@@ -163,6 +161,7 @@ Partial Module util
             "insert into T96(상호,사업자등록번호,전화번호,CPU," & _
                 "writer,writera,content,contenta,일자,처리예정일,신청년월,state,시리얼번호,기관설정,CLIPIMAGE) values(@상호, @사업자등록번호,@전화번호," & _
             "@CPU,@writer,@writera,@content,@contenta," & StrGetDate & "," & StrGetDate & ",@신청년월,@state,@시리얼번호,@국세청설정,@CLIPIMAGE)"
+            cmd.Parameters.RemoveAt("@처리예정일")
         Else
             cmd.CommandText = "insert into T96(상호,사업자등록번호,전화번호,CPU," & _
                   "writer,writera,content,contenta,일자,처리예정일,신청년월,state,시리얼번호,기관설정,CLIPIMAGE) values(@상호, @사업자등록번호,@전화번호," & _
