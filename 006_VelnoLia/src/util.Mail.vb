@@ -10,7 +10,7 @@ Partial Module util
     Public Function GetImageFromMDB(ByRef imageName As String) As Bitmap
 
         Try
-            Dim con As New OleDb.OleDbConnection()
+            Using con As New OleDb.OleDbConnection()
             con.ConnectionString = ConnStr
             con.Open()
             Dim comm = con.CreateCommand
@@ -19,7 +19,7 @@ Partial Module util
             ' single AddWithValue call fills the one marker.
             comm.Parameters.AddWithValue("@경로", If(imageName, ""))
 
-            Dim reader As OleDb.OleDbDataReader = comm.ExecuteReader
+            Using reader As OleDb.OleDbDataReader = comm.ExecuteReader
             If reader.Read Then
                 Try
                     ' reader(0) is the 자료 column. If it does not hold a byte array, this
@@ -27,7 +27,9 @@ Partial Module util
                     Dim bytes() As Byte = reader(0)
 
                     Dim ms As New IO.MemoryStream(bytes)
-                    Dim ImagDraw = New Bitmap(ms)
+                    Dim src As New Bitmap(ms)
+                    Dim ImagDraw = New Bitmap(src)
+                    src.Dispose()
                     ms.Close()
 
                     Return ImagDraw
@@ -38,9 +40,11 @@ Partial Module util
                 End Try
             End If
             reader.Close()
+            End Using
             con.Close()
             comm.Dispose()
             con.Dispose()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -52,9 +56,8 @@ Partial Module util
 
     ''' <summary>
     ''' Reads the whole file at iPath into memory and inserts one row into 사진자료, with iPath as 경로
-    ''' and the byte count as 크기. 경로 is the same key GetImageFromMDB searches on. Failures only
-    ''' write to the console; no value is ever assigned as the result, so callers always get
-    ''' Nothing.
+    ''' and the byte count as 크기. 경로 is the same key GetImageFromMDB searches on. Failures write
+    ''' to the console and give False; a saved row gives True, and a missing file gives Nothing.
     ''' </summary>
     Public Function SaveImage(ByVal iPath As String)
 
@@ -87,11 +90,17 @@ Partial Module util
                 ' The length is stored as text, so a 2048-byte file records "2048" in 크기.
                 cmmd.Parameters.Add("@크기", OleDb.OleDbType.VarChar, 100).Value = fs.Length
 
+                Using conn
                 conn.Open()
                 cmmd.ExecuteNonQuery()
                 conn.Close()
+                End Using
+                Return True
             Catch e As Exception
                 Console.Write(e.ToString)
+                Return False
+            Finally
+                sr.Close()
             End Try
         Else
             Console.Write("그런 파일 없습니다.")
@@ -103,25 +112,26 @@ Partial Module util
         Dim command As OleDb.OleDbCommand
         Dim sql As String = ""
         connection = New OleDb.OleDbConnection(ConnStr)
-        sql = "SELECT 자료 FROM 사진자료"
+        sql = "SELECT 자료 FROM 사진자료 where 경로=?"
 
         command = New OleDb.OleDbCommand(sql, connection)
+        command.Parameters.AddWithValue("@경로", If(iPath, ""))
 
         connection.Open()
-        ' With no WHERE clause, ExecuteScalar returns the 자료 value of the first row the query
-        ' yields; an empty table gives Nothing, and the decode block is skipped.
+        ' ExecuteScalar returns the 자료 value of the first row whose 경로 matches iPath; no
+        ' match gives Nothing, and the decode block is skipped.
         Dim imgBinary() As Byte = command.ExecuteScalar()
         connection.Close()
         Dim img As Image = Nothing
         If Not imgBinary Is Nothing Then
             Using ms As New IO.MemoryStream(imgBinary, 0, imgBinary.Length)
                 ms.Write(imgBinary, 0, imgBinary.Length)
-                img = Image.FromStream(ms, True)
+                ms.Position = 0
+                Using src As Image = Image.FromStream(ms, True)
+                    img = New Bitmap(src)
+                End Using
             End Using
-            Dim picFromDB As New PictureBox
-
-            picFromDB.Image = img
-            Exit Function
+            Return img
         End If
 
     End Function
@@ -160,7 +170,8 @@ Partial Module util
 
     ''' <summary>
     ''' Sends one mail from a fixed account. The body starts with the 사업자등록번호, 상호 and 전화 values from
-    ''' sv공급자대체, then the caller's text, then "[HELPDESK]". It returns True after Smtp송신 returns. It
+    ''' sv공급자대체, then the caller's text, then "[HELPDESK]". It returns True after Smtp송신 succeeds and
+    ''' False when Smtp송신 fails. It
     ''' returns False when building the message throws, after reporting through F에러리포트.
     ''' </summary>
     Public Function F메일송신(ByVal p보내는메일 As String, ByVal p받는메일 As String, ByVal p메일제목 As String, ByVal p메일본문 As String, ByVal p첨부파일 As String, Optional ByVal is메시지 As Boolean = True)
@@ -195,9 +206,12 @@ Partial Module util
                 m.Attachments.Add(fattch)
             End If
 
-            ' Smtp송신 catches its own send errors and its return value is not checked here, so this
+            ' Smtp송신 catches and reports its own send errors and returns False, so this
             ' method's Catch only sees failures that happen while the message is being built.
-            Smtp송신(m, is메시지)
+            If Not CBool(Smtp송신(m, is메시지)) Then
+                m.Dispose()
+                Return False
+            End If
             ' Disposing the message also disposes its attachments, which releases the attached
             ' file.
             m.Dispose()
@@ -221,11 +235,12 @@ Partial Module util
     ''' </summary>
     Public Function Smtp송신(ByVal o메일 As System.Net.Mail.MailMessage, Optional ByVal is메시지 As Boolean = True)
         Try
-            Dim SMTPClient As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient
+            Using SMTPClient As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient
             SMTPClient.Host = "mail.example"
             SMTPClient.Credentials = New System.Net.NetworkCredential("mailer@mail.example", "YOUR_SMTP_PASSWORD")
             SMTPClient.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
             SMTPClient.Send(o메일)
+            End Using
             Return True
 
         Catch ex As Exception
