@@ -2,7 +2,7 @@ Public Class C닷넷버전
     ''' <summary>
     ''' Main first finds the highest Version text under the v4 keys. If that text sorts at or above
     ''' "4.0", the Release-based name is returned instead. 현재45버전얻기 always gives a non-empty string,
-    ''' so the check below always passes when reached. Example: "4.6.01055" compares above "4.0",
+    ''' so the check below also skips its "설치되지 않음" texts. Example: "4.6.01055" compares above "4.0",
     ''' Release 394254 maps to "4.6.1", and that is the result.
     ''' </summary>
     Shared Function Main() As String ' 보정된 function임!!!! 2015년 4월 7일
@@ -12,7 +12,7 @@ Public Class C닷넷버전
         ' "4.0" and is returned unchanged.
         If String.Compare(버전I_dec, "4.0") >= 0 Then
             Dim sjsj = 현재45버전얻기() ' 4.0 이상이면 Release 값으로 실제 버전을 얻음
-            If sjsj <> "" Then
+            If sjsj <> "" AndAlso Not sjsj.StartsWith("설치되지 않음") Then
                 Return sjsj
             End If
 
@@ -35,18 +35,22 @@ Public Class C닷넷버전
 
         Dim myKey As Microsoft.Win32.RegistryKey
 
-        myKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, "").OpenSubKey(sRegKRoot)
+        Using 기본키 As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, "")
+            myKey = 기본키.OpenSubKey(sRegKRoot)
+        End Using
 
-        If Not (myKey Is Nothing) Then
-            If Not (myKey.GetValue("Release") Is Nothing) Then
-                Dim m先46 As Integer = myKey.GetValue("Release")
+        Using myKey
+            If Not (myKey Is Nothing) Then
+                If Not (myKey.GetValue("Release") Is Nothing) Then
+                    Dim m先46 As Integer = myKey.GetValue("Release")
 
-                ' 393295 is the same lower bound that Release순번을45버전얻기 maps to "4.6".
-                If m先46 >= 393295 Then
-                    Return True ' 46버전 맞슴
+                    ' 393295 is the same lower bound that Release순번을45버전얻기 maps to "4.6".
+                    If m先46 >= 393295 Then
+                        Return True ' 46버전 맞슴
+                    End If
                 End If
             End If
-        End If
+        End Using
         Return False
 
     End Function
@@ -133,7 +137,8 @@ Public Class C닷넷버전
 
     Private Shared Function GetDotNetVersion() As String ' v4 키 중 가장 높은 버전
         Dim 최고버전 As String = ""
-        Dim myKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, "").OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP")
+        Dim 기본키 As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, "")
+        Dim myKey As Microsoft.Win32.RegistryKey = 기본키.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP")
         For Each 키 As String In myKey.GetSubKeyNames
             If 키.StartsWith("v4") = False Then
                 Continue For
@@ -181,10 +186,14 @@ Public Class C닷넷버전
                         최고버전 = version
                     End If
                 End If
+                subKeyReg.Close()
 
             Next
+            myKeysub.Close()
 
         Next
+        myKey.Close()
+        기본키.Close()
 
         Return 최고버전
     End Function
@@ -238,6 +247,9 @@ Public Class C닷넷버전
 
         ' Only the first collected line is returned; when the top v4 key itself was counted, that
         ' is its line.
+        If arrList.Count = 0 Then
+            Return ""
+        End If
         Return (arrList(0))
 
     End Function
