@@ -153,6 +153,7 @@ Public Class vbOrder입금내역
         End If
 
         conectString = "Data Source=" + dbServer + ";Initial Catalog=" + dbName + ";User ID=" + dbUser + ";Password=" + FEncry.F디코드(dbPwd) + ""
+        dataConnectString = conectString
 
     End Sub
 
@@ -189,15 +190,14 @@ Public Class vbOrder입금내역
                         bankUserName = sdr("bank_user").ToString.Trim
                         bankFullname = sdr("bank_name").ToString.Trim
                         accNum = sdr("bank_num").ToString.Trim
-                        ' The key is element 1 of util.drSPLIT on "-". Hashtable.Add throws on a
-                        ' duplicate key; the loop then ends in the Catch, and only the rows read
-                        ' so far remain in the combo and the cache.
+                        ' The key is element 1 of util.drSPLIT on "-". A later code with the same
+                        ' key replaces the earlier cache entry, and the loop goes on.
                         bankName = util.drSPLIT(code, "-", 3, 1000)(1)
                         bankUserInfo = New ArrayList
                         bankUserInfo.Add(bankUserName)
                         bankUserInfo.Add(bankFullname)
                         bankUserInfo.Add(accNum)
-                        bankSearhInfo.Add(bankName, bankUserInfo)
+                        bankSearhInfo(bankName) = bankUserInfo
                         ' Entries are bank_name, "-", then code. F조회실행 splits this text on "-" and
                         ' takes element 2, which is the second segment of code as long as
                         ' bank_name has no "-". Example: name "Full" and code "P-Q-R" give
@@ -426,8 +426,8 @@ Public Class vbOrder입금내역
     End Sub
 
     ''' <summary>
-    ''' Two texts drive two actions. "대기종료", which F긴급정지버튼비활성 sets after every query, shows a stop
-    ''' message and runs F완료처리. "종료" closes the form. Any other text does nothing.
+    ''' Two texts drive two actions. "대기종료" shows a stop message and runs F완료처리. "종료", which
+    ''' F긴급정지버튼비활성 sets after every query, closes the form. Any other text does nothing.
     ''' </summary>
     Private Sub bt종료_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt종료.Click
         If Me.bt종료.Text.Trim = "대기종료" Then
@@ -477,12 +477,12 @@ Public Class vbOrder입금내역
     '////////////////////////// 시작 버튼 관련 
     Private Sub F긴급정지버튼비활성()
         ' Reverse of F전체대기해제: clear the busy flag, stop the clock, unlock the controls, and set
-        ' the exit button text that bt종료_Click treats as a stop request.
+        ' the exit button text that bt종료_Click treats as a close request.
         Me.isToastProcess = False
         F타임중지()
         F시작분()
         F조작버튼활성(True)
-        Me.bt종료.Text = "대기종료"
+        Me.bt종료.Text = "종료"
     End Sub
 
     '/////////////////////작동시간 체크 관련 
@@ -572,6 +572,7 @@ Public Class vbOrder입금내역
         Dim sqlParams As New List(Of SqlParameter)
 
         Dim selectClause As String = ""
+        Dim havingClause As String = ""
         If selectBankNum.Length > 0 Then
             selectClause = "AND 통장번호 = @bankNum "
             sqlParams.Add(New SqlParameter("@bankNum", selectBankNum))
@@ -607,9 +608,9 @@ Public Class vbOrder입금내역
             Dim sarchData As String = sarchVal(Me.tb검색값.Text.ToString)
             Dim sendWhere As String = ""
             If selectCol = 0 Then
-                selectClause += "AND 거래처.name like '%" + sarchVal(Me.tb검색값.Text.ToString) + "%'  "
+                selectClause += "AND tb_shiiresaki_mst.shiiresaki_nm_1 like '%" + sarchVal(Me.tb검색값.Text.ToString) + "%'  "
             ElseIf selectCol = 1 Then
-                selectClause += "AND 입금금액 like @amount"
+                havingClause = " having sum(tb_yakuhin_nouhin_nounyu_meisai.nounyuu_amount) + sum(isnull(tb_yakuhin_nouhin_nounyu_meisai.nounyuu_amount_tax, 0)) like @amount"
                 sqlParams.Add(New SqlParameter("@amount", Me.tb검색값.Text.ToString))
             End If
         End If
@@ -655,12 +656,13 @@ Public Class vbOrder입금내역
         ' The GROUP BY lists exactly the non-aggregated columns of the SELECT, so a column added
         ' to one must also be added to the other.
         sql += " group by tb_yakuhin_nouhin.nouhin_yoteibi,tb_shiiresaki_mst.shiiresaki_nm_1 , tb_yakuhin_nouhin.yakuhin_cd ,tb_yakuhin_chuumon_hachuu_meisai.chuumon_tanka,tb_yakuhin_nouhin.nounyuu_flg,tb_yakuhin_nouhin_nounyu_denpyou.nounyuu_no"
+        sql += havingClause
 
 
         Using conn As New SqlClient.SqlConnection(dataConnectString)
             conn.Open()
-            ' goSql discards errors and returns an empty table, which the count check below
-            ' handles like a query with no rows.
+            ' goSql passes errors on to F조회실행; an empty table is handled by the count check
+            ' below like a query with no rows.
             readDt = goSql(conn, sql, sqlParams)
 
             conn.Close()
@@ -685,8 +687,8 @@ Public Class vbOrder입금내역
         If readDt.DefaultView.Count > 0 Then
             For i = 0 To readDt.DefaultView.Count - 1
                 ' Each result row is matched back to the partner cache by its 거래처 name.
-                ' Hashtable.Item gives Nothing for an unknown key, so the first cell write throws.
-                ' The Catch then leaves that row blank and the loop goes on.
+                ' Hashtable.Item gives Nothing for an unknown key; the partner cells are then
+                ' skipped and the rest of the row is still filled.
                 Dim sessionList As DataRowView = readDt.DefaultView.Item(i)
 
                 Try
@@ -697,9 +699,11 @@ Public Class vbOrder입금내역
                     ' Grid placement: bank_num goes to ColStandbyButton, bank_name to
                     ' ColOrderButton, bank_user to the hidden ColIndex, and the partner name to
                     ' ColStateCode. All go through fpCellType as locked, left-aligned text.
-                    fpCellType(fp1.ActiveSheet.Cells(i, ColStandbyButton), localBankInfo(2), "문자", "좌측", True)
-                    fpCellType(fp1.ActiveSheet.Cells(i, ColOrderButton), localBankInfo(1), "문자", "좌측", True)
-                    fpCellType(fp1.ActiveSheet.Cells(i, ColIndex), localBankInfo(0), "문자", "좌측", True)
+                    If localBankInfo IsNot Nothing Then
+                        fpCellType(fp1.ActiveSheet.Cells(i, ColStandbyButton), localBankInfo(2), "문자", "좌측", True)
+                        fpCellType(fp1.ActiveSheet.Cells(i, ColOrderButton), localBankInfo(1), "문자", "좌측", True)
+                        fpCellType(fp1.ActiveSheet.Cells(i, ColIndex), localBankInfo(0), "문자", "좌측", True)
+                    End If
                     fpCellType(fp1.ActiveSheet.Cells(i, ColStateCode), bankName, "문자", "좌측", True)
 
                     Dim inputVal As String = ""
@@ -768,7 +772,7 @@ Public Class vbOrder입금내역
 
     ''' <summary>
     ''' Parameterized form used by F자료호출. The given parameters are attached before execution, and
-    ''' errors are discarded the same way as in the other overload.
+    ''' errors are passed on to the caller, unlike the other overload.
     ''' </summary>
     Private Function goSql(ByVal ParamConn As SqlClient.SqlConnection, ByVal sql As String, ByVal sqlParams As List(Of SqlParameter)) As DataTable
         Dim readDt As New DataTable
@@ -785,7 +789,7 @@ Public Class vbOrder입금내역
                 End Using
 
             Catch ex As Exception
-
+                Throw
             End Try
         End Using
         Return readDt
@@ -832,7 +836,7 @@ Public Class vbOrder입금내역
                 ' that wrap at the limits.
                 Dim cellType1 As New PercentCellType
                 cellType1.DecimalPlaces = 3
-                cellType1.DecimalSeparator = "1,000,000"
+                cellType1.DecimalSeparator = "."
                 cellType1.FixedPoint = True
                 cellType1.LeadingZero = LeadingZero.UseRegional
                 cellType1.MaximumValue = 50000.0#
@@ -956,7 +960,7 @@ Public Class vbOrder입금내역
             Me.dt1.Value = Today()
             Me.dt2.Value = Today()
         Else
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(Me.dtInit, False, 0), 6) + "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(Me.dtInit, False, 0), 8) + "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(Me.dtInit, False, 0)))
         End If
 
@@ -969,13 +973,13 @@ Public Class vbOrder입금내역
         Me.dt2.Value = Today()
     End Sub
     ''' <summary>
-    ''' Month of dtInit: the first six characters of util.DTOC's text plus "01" give the start, and
+    ''' Month of dtInit: the first eight characters of util.DTOC's text plus "01" give the start, and
     ''' util.ENDDAY of the same text gives the end. The Try keeps a failed conversion from stopping
     ''' Load, which calls this.
     ''' </summary>
     Private Sub bt금월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금월.Click
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(Me.dtInit, False, 0), 6) + "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(Me.dtInit, False, 0), 8) + "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(Me.dtInit, False, 0)))
         Catch ex As Exception
 
@@ -988,7 +992,7 @@ Public Class vbOrder입금내역
     ''' </summary>
     Private Sub bt전월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Try
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 6) + "01")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1), False, 0), 8) + "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value, False, 0)))
 
         Catch ex As Exception
@@ -1038,10 +1042,10 @@ Public Class vbOrder입금내역
 
     Private Sub bt금년_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
-            ' Year range of dtInit, built from the first two characters of util.DTOC's text plus
-            ' "0101" and "1231". AddYears(0) leaves the date unchanged.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dtInit.AddYears(0), False, 0), 2) + "0101")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dtInit.AddYears(0), False, 0), 2) + "1231")
+            ' Year range of dtInit, built from the first four characters of util.DTOC's text plus
+            ' "-01-01" and "-12-31". AddYears(0) leaves the date unchanged.
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dtInit.AddYears(0), False, 0), 4) + "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dtInit.AddYears(0), False, 0), 4) + "-12-31")
 
         Catch ex As Exception
 
@@ -1052,8 +1056,8 @@ Public Class vbOrder입금내역
         Try
             ' Steps one year back from the current dt1, and dt2 is built from the new dt1, so
             ' repeated clicks walk back year by year.
-            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 2) + "0101")
-            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 2) + "1231")
+            dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1), False, 0), 4) + "-01-01")
+            dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value, False, 0), 4) + "-12-31")
 
         Catch ex As Exception
 
