@@ -123,7 +123,7 @@ Public Class vb매출집계표ForVip
         Dim ii As Integer
         ' The same util.SUBS(dt1.Text, 3, 2) slice is used as the year in S_화면조회 and S_총합, so the
         ' headers and the query stay in step. Every month header SJ2 to SJ13 gets this same text
-        ' followed by "월".
+        ' followed by "년", its month number and "월".
         Dim s년도 As String = util.SUBS(dt1.Text.ToString(), 3, 2)
         '그리드 초기화() 
         Try
@@ -140,18 +140,18 @@ Public Class vb매출집계표ForVip
 
             fp1_Sheet1.ColumnHeader.Cells(0, SJ1).Text = "전" 'SJ1 전년도
 
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ2).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ3).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ4).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ5).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ6).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ7).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ8).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ9).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ10).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ11).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ12).Text = s년도 & "월"
-            fp1_Sheet1.ColumnHeader.Cells(0, SJ13).Text = s년도 & "월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ2).Text = s년도 & "년1월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ3).Text = s년도 & "년2월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ4).Text = s년도 & "년3월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ5).Text = s년도 & "년4월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ6).Text = s년도 & "년5월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ7).Text = s년도 & "년6월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ8).Text = s년도 & "년7월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ9).Text = s년도 & "년8월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ10).Text = s년도 & "년9월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ11).Text = s년도 & "년10월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ12).Text = s년도 & "년11월"
+            fp1_Sheet1.ColumnHeader.Cells(0, SJ13).Text = s년도 & "년12월"
 
             fp1_Sheet1.ColumnHeader.Cells(0, SJ14).Text = "계" 'SJ14 계
 
@@ -266,6 +266,7 @@ Public Class vb매출집계표ForVip
                 Catch ex As Exception
                     ' After a query error the grid keeps the header-only state that S_화면초기화 left.
                     EMsg = ex.Message
+                    MsgBox(ex.Message)
                     Exit Sub
                 Finally
 
@@ -349,6 +350,7 @@ Public Class vb매출집계표ForVip
 
             Catch ex As Exception
                 EMsg = ex.Message.ToString
+                MsgBox(ex.Message)
             End Try
         Else
             ' Without comparison there is one row per AL entry, and "계" is the last row.
