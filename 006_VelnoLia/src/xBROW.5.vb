@@ -406,6 +406,8 @@ Partial Public Class XBROW
         Catch ex As Exception
 
             MsgBox(ex.Message)
+            Me.Cursor = Cursors.Arrow
+            Exit Sub
 
         End Try
 
