@@ -289,6 +289,7 @@ Partial Public Class xMEMO_talk
 
             Try
                 bmp.Write(b본문데이타, 0, b본문데이타.Length)
+                bmp.Position = 0
                 Me.img본문이미지 = System.Drawing.Image.FromStream(bmp, True)
             Finally
                 If Not bmp Is Nothing Then
@@ -315,6 +316,7 @@ Partial Public Class xMEMO_talk
         Try
             Using img As System.IO.MemoryStream = New System.IO.MemoryStream(b본문데이타, 0, b본문데이타.Length)
                 img.Write(b본문데이타, 0, b본문데이타.Length)
+                img.Position = 0
                 bm = System.Drawing.Image.FromStream(img, True)
             End Using
 
@@ -326,6 +328,8 @@ Partial Public Class xMEMO_talk
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
+        Finally
+            If bm IsNot Nothing Then bm.Dispose()
         End Try
 
         Dim pro As New System.Diagnostics.Process
@@ -333,7 +337,7 @@ Partial Public Class xMEMO_talk
         pro.StartInfo.UseShellExecute = True
 
         pro.StartInfo.FileName = "mspaint.exe"
-        pro.StartInfo.Arguments = System.Environment.SystemDirectory & "\" & 출력파일명
+        pro.StartInfo.Arguments = 출력파일명
         pro.Start()
     End Sub
 
