@@ -168,10 +168,19 @@ Partial Public Class xMEMO_talk
 				aumy = True
 				aumr = True
 			End If
-			tb발신문자.Focus()
+			If tb발신문자.InvokeRequired Then
+				tb발신문자.BeginInvoke(New MethodInvoker(Sub() tb발신문자.Focus()))
+			Else
+				tb발신문자.Focus()
+			End If
 		End If
 		If 새글있음 And aunq <> "" Then
-			Text = aunq
+			If InvokeRequired Then
+				Dim 제목 As String = aunq
+				BeginInvoke(New MethodInvoker(Sub() Text = 제목))
+			Else
+				Text = aunq
+			End If
 		End If
 		auoe = False
 	End Sub
@@ -255,11 +264,12 @@ Partial Public Class xMEMO_talk
 			cmd.ExecuteNonQuery()
 			trans.Commit()
 			' Reloads synchronously after commit so the new post shows before True is returned.
+			If auog IsNot Nothing AndAlso auog.IsAlive Then auog.Join()
 			xM덧글_talk로드(False)
 			auna = True
 		Catch ex As Exception
 			' Any error rolls the insert back. A message box appears only when bool창닫기처리 is True.
-			trans.Rollback()
+			If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
 			If bool창닫기처리 Then
 				MsgBox(ex.Message & "")
 			End If
