@@ -83,11 +83,11 @@ Partial Public Class xMEMO_talk
                     If IO.File.Exists(x알림음파일) = False Then
                         ctm덧글_기본음.Checked = True
                         ctm덧글_알림음.Text = "기본음..."
-                        Exit Sub
+                    Else
+                        ctm덧글_소리파일지정.Checked = True
+                        ctm덧글_알림음.Text = "파일지정..."
+                        ctm덧글_소리파일지정.Text = x알림음파일
                     End If
-                    ctm덧글_소리파일지정.Checked = True
-                    ctm덧글_알림음.Text = "파일지정..."
-                    ctm덧글_소리파일지정.Text = x알림음파일
             End Select
 
             Dim x = util.cfgRead("덧글대화시각표시", "", "")
@@ -283,6 +283,8 @@ Partial Public Class xMEMO_talk
             MsgBox("파일을 전송할 수 없습니다.", Nothing, Nothing)
             Exit Sub
         Finally
+            If r IsNot Nothing Then r.Close()
+            If o IsNot Nothing Then o.Close()
 
         End Try
 
@@ -331,6 +333,7 @@ Partial Public Class xMEMO_talk
 
         Dim OleCon As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
         OleCon.Open()
+        Try
 
         Dim OleCom As OleDb.OleDbCommand = OleCon.CreateCommand
 
@@ -339,7 +342,9 @@ Partial Public Class xMEMO_talk
         OleCom.CommandText = "delete from xmemo_talk where key값 = " & aunw
         OleCom.ExecuteNonQuery()
 
-        OleCon.Close()
+        Finally
+            OleCon.Close()
+        End Try
 
         xM덧글_talk로드(False)
     End Sub
