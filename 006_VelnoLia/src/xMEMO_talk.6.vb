@@ -206,7 +206,7 @@ Partial Public Class xMEMO_talk
                     '아래 3줄이 있으면 파일이 실행되고, 없으면 파일저장후 폴더만 열림.
                     PROC.StartInfo.UseShellExecute = True
                     PROC.StartInfo.FileName = "explorer.exe"
-                    PROC.StartInfo.Arguments = (System.Environment.SystemDirectory + "\") & FLE
+                    PROC.StartInfo.Arguments = """" & FLE & """"
                     PROC.Start()
 
 
