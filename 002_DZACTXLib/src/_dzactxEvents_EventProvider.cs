@@ -101,7 +101,7 @@ namespace DZACTXLib
                 // Count is taken before removal and spans all event kinds; with two helpers of any
                 // kinds, removing one sees 2 and keeps the connection, and removing the second
                 // sees 1 and releases it.
-                int nCount = m_aEventSinkHelpers.Count;
+                int nCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < nCount; index++)
                 {
                     _dzactxEvents_SinkHelper tmp1 = (_dzactxEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -160,7 +160,7 @@ namespace DZACTXLib
         {
             lock (this)
             {
-                int nCount = m_aEventSinkHelpers.Count;
+                int nCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < nCount; index++)
                 {
                     _dzactxEvents_SinkHelper tmp1 = (_dzactxEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -208,7 +208,7 @@ namespace DZACTXLib
         {
             lock (this)
             {
-                int nCount = m_aEventSinkHelpers.Count;
+                int nCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < nCount; index++)
                 {
                     _dzactxEvents_SinkHelper tmp1 = (_dzactxEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -257,7 +257,7 @@ namespace DZACTXLib
         {
             lock (this)
             {
-                int nCount = m_aEventSinkHelpers.Count;
+                int nCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < nCount; index++)
                 {
                     _dzactxEvents_SinkHelper tmp1 = (_dzactxEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -304,7 +304,7 @@ namespace DZACTXLib
         {
             lock (this)
             {
-                int nCount = m_aEventSinkHelpers.Count;
+                int nCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < nCount; index++)
                 {
                     _dzactxEvents_SinkHelper tmp1 = (_dzactxEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -351,7 +351,7 @@ namespace DZACTXLib
         {
             lock (this)
             {
-                int nCount = m_aEventSinkHelpers.Count;
+                int nCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < nCount; index++)
                 {
                     _dzactxEvents_SinkHelper tmp1 = (_dzactxEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -399,7 +399,7 @@ namespace DZACTXLib
         {
             lock (this)
             {
-                int nCount = m_aEventSinkHelpers.Count;
+                int nCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < nCount; index++)
                 {
                     _dzactxEvents_SinkHelper tmp1 = (_dzactxEvents_SinkHelper)m_aEventSinkHelpers[index];
