@@ -127,7 +127,7 @@ Public Class frm복수공급자등록선택
         End If
 
         ' Width string used by cfgRead when nothing has been saved yet.
-        Dim sv기본 As String = "1>500;2>400;3>200;4>200;5>200;6>300;7>200;8>300;9>300;10>300;11>300;12>300;13>300;14>300;15>300;16>300;17>300;18>300;19>300;20>300;21>300"
+        Dim sv기본 As String = "500400200200200300200300300300300300300300300300300300300300300"
         sv폼폭저장파일명 = "e:\mim\config\frm복수공급자등록선택"
         sv폼폭저장파일명 = STRT(sv폼폭저장파일명, "frm", "")
         sv폼폭저장파일명 = STRT(sv폼폭저장파일명, ".vb", "")
@@ -261,7 +261,7 @@ Public Class frm복수공급자등록선택
         Dim da As OleDbDataAdapter
         Dim cn As New OleDbConnection(ConnStr)
         da = New OleDbDataAdapter("SELECT * FROM images WHERE NUMS = ?", cn)
-        da.SelectCommand.Parameters.AddWithValue("@NUMS", as사업자번호)
+        da.SelectCommand.Parameters.AddWithValue("@NUMS", "NUMS_" & as사업자번호)
         Dim dt As New DataTable
         da.Fill(dt)
 
@@ -441,7 +441,7 @@ Public Class frm복수공급자등록선택
     End Sub
 
     ''' <summary>
-    ''' Deletes every images row whose NUMS equals the active row's number without dashes, then
+    ''' Deletes every images row whose NUMS equals the active row's "NUMS_" key, then
     ''' refreshes the preview. Database errors are shown as a message.
     ''' </summary>
     Private Sub bt도장삭제_Click(sender As Object, e As EventArgs) Handles bt도장삭제.Click
@@ -457,7 +457,7 @@ Public Class frm복수공급자등록선택
 
         Try
             cmd.CommandText = "DELETE FROM images WHERE NUMS = ?"
-            cmd.Parameters.AddWithValue("@NUMS", str사업자번호)
+            cmd.Parameters.AddWithValue("@NUMS", "NUMS_" & str사업자번호)
 
             cmd.ExecuteNonQuery()
             cn.Close()
@@ -466,6 +466,7 @@ Public Class frm복수공급자등록선택
             MsgBox("도장이 삭제되었습니다 !")
 
         Catch ex As Exception
+            cn.Close()
             MsgBox(ex.Message)
 
         End Try
