@@ -191,7 +191,7 @@ EXIT_Nasaup_check:
       ' second marker. A missing marker makes InStr return 0, which gives a negative length that
       ' throws and is caught.
       PRINT납세자 = sResult.Substring(n납세자 + 8, n납세자끝 - n납세자 - 9).Trim
-      PRINT상태 = sResult.Substring(n상태 + 11, n상태끝 - n상태 - 12).Trim
+      PRINT상태 = sResult.Substring(n상태 + 17, n상태끝 - n상태 - 18).Trim
     Catch ex As Exception
     End Try
     ' A two-element array (indices 0 and 1) is always returned, with empty strings for the parts
@@ -311,8 +311,10 @@ EXIT_Nasaup_check:
     End Try
   End Function
 
+  Private rnd난수 As New Random()
+
   Public Function Random난수(n As Integer) As Integer
-    Dim rnd As New Random(DateTime.Now.Millisecond)
+    Dim rnd As Random = rnd난수
     ' Next(1, n) returns a value from 1 to n-1, and n below 1 throws.
     Return rnd.Next(1, n)
   End Function
@@ -366,9 +368,12 @@ EXIT_Nasaup_check:
     ' Draws the sample text at the origin with a red box of its measured size, which shows the
     ' padding that MeasureString includes.
     ssMin = e.Graphics.MeasureString(s, f)
-    e.Graphics.DrawRectangle(New Pen(Color.Red, 1), 0, 0, ssMin.Width,
+    Using p As New Pen(Color.Red, 1)
+      e.Graphics.DrawRectangle(p, 0, 0, ssMin.Width,
                                      ssMin.Height)
+    End Using
     e.Graphics.DrawString(s, f, Brushes.Black, New PointF(0, 0))
+    f.Dispose()
   End Sub
 
   ' 주어진 문자열을 넣었을 때 영역에 꽉 차게 표시할 수 있는 font size를 반환한다.
@@ -393,9 +398,14 @@ EXIT_Nasaup_check:
   Return New Font(PreferedFont.FontFamily, fontSize)
   End Function
 
+  Private Function URL스킴제거(URL As String) As String
+    If drAT("://", URL, False) > 0 Then Return drSPLIT(URL, "://", 2, 1000)(1)
+    Return URL
+  End Function
+
   Public Function URL2IP(URL As String) As String
-    Dim str도메인 As String = drSPLIT(URL, "://", 2, 1000)(0)
-    Dim str내부포트 As String = drSPLIT(URL, ":", 2, 1000)(1)
+    Dim str도메인 As String = drSPLIT(URL스킴제거(URL), ":", 2, 1000)(0)
+    Dim str내부포트 As String = drSPLIT(URL스킴제거(URL), ":", 2, 1000)(1)
     ' When drAT finds a dot, the whole URL is passed to IPv4변환. Otherwise the host is resolved
     ' here, and its first address is resolved again to the first IPv4 form.
     If drAT(".", URL, False) > 0 Then
@@ -429,8 +439,8 @@ EXIT_Nasaup_check:
 
 
   Public Function IPv4변환(URL로컬 As String) As String
-    Dim str도메인 As String = drSPLIT(URL로컬, "://", 2, 1000)(0)
-    Dim str내부포트 As String = drSPLIT(URL로컬, ":", 2, 1000)(1)
+    Dim str도메인 As String = drSPLIT(URL스킴제거(URL로컬), ":", 2, 1000)(0)
+    Dim str내부포트 As String = drSPLIT(URL스킴제거(URL로컬), ":", 2, 1000)(1)
 
     Dim siteEntry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(str도메인)
     Dim ipv4address As String = ""
@@ -448,7 +458,7 @@ EXIT_Nasaup_check:
     ' Drops a scheme prefix, or a leading "//" and anything after the next slash, before splitting
     ' off any port.
     If drAT("://", URL, False) > 0 Then
-      URL = drSPLIT(URL, "://", 2, 1000)(0)
+      URL = drSPLIT(URL, "://", 2, 1000)(1)
     Else
       If drLEFT(URL, 2) = "//" Then
         URL = drSPLIT(SUBS(URL, 3, 10000000), "/", 2, 1000)(0)
