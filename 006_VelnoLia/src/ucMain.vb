@@ -108,9 +108,11 @@ Public Class ucMain
             gr.FillRectangle(tb, borderW, Bd - Me.Height_Footer, Bw - borderW * 2, Me.Height_Footer - borderW)
             ' The lighter image fills the body between the two bands, from y 65 with height 734 -
             ' 65 - 50 = 619 in the example, so the three fills meet without gaps.
+            tb.Dispose()
             tb = New TextureBrush(Bg_Main_Body2)
             'body
             gr.FillRectangle(tb, borderW, Me.Height_Header, Bw - borderW * 2, Bd - Me.Height_Header - Me.Height_Footer)
+            tb.Dispose()
 
             'ขอบด้านข้าง
             gr.DrawImage(Bg_Main_L2, New Rectangle(0, Me.Height_Header, borderW, Bd - Me.Height_Header - Me.Height_Footer))
