@@ -346,10 +346,12 @@ Public Class ucPanelTitleV
         ' Title band body, tiled from x 20 to Width - 20 and from y 20 down to TitleHeight. For a
         ' 150 by 51 control with TitleHeight 30, this is a 110 by 10 rectangle at (20, 20).
         mG.FillRectangle(mtb, mBorder, mBorder, Me.Width - mBorder * 2, mulValue - mBorder)
+        mtb.Dispose()
         mtb = New TextureBrush(mBodyLite)
         ' Lower body, from TitleHeight down to 20 pixels above the bottom. In the same 150 by 51
         ' example that leaves 51 - 30 - 20 = 1 pixel.
         mG.FillRectangle(mtb, mBorder, mulValue, Me.Width - mBorder * 2, Me.Height - mulValue - mBorder)
+        mtb.Dispose()
 
         Dim mRC As Rectangle
         mRC = New Rectangle(0, 0, mBorder, Me.Height)
