@@ -187,6 +187,7 @@ Public Class C이미지양식
                 frmPV.autoCenter = False
                 frmPV.p문서명 = p문서명
                 frmPV.ShowDialog()
+                frmPV.Dispose()
             Else
                 ' If the configured printer is accepted it is used directly. If not, and
                 ' cfgFORMDIRECT is 2, a PrintDialog is shown, and cancelling it stops the print.
@@ -227,6 +228,7 @@ Public Class C이미지양식
             frmPV.p문서명 = p문서명
 
             frmPV.ShowDialog()
+            frmPV.Dispose()
         ElseIf is문자발송 Then
             ' The text-message path always uses the fixed document name "거래명세서", whatever p문서명
             ' holds.
@@ -246,6 +248,7 @@ Public Class C이미지양식
             frmPV.p지점이동공급자 = p지점이동공급자
 
             frmPV.ShowDialog()
+            frmPV.Dispose()
         End If
     End Sub
 

@@ -158,6 +158,7 @@ Public Class C이미지거래표
 				dlg.autoCenter = False
 				dlg.p문서명 = p문서명
 				dlg.ShowDialog()
+				dlg.Dispose()
 			Else
 				' For direct printing, an accepted configured printer is used. Otherwise a
 				' print dialog appears only when cfgFORMDIRECT is 2, and cancelling it skips
@@ -195,6 +196,7 @@ Public Class C이미지거래표
 			dlg.p이메일거래처 = p이메일거래처
 			dlg.p문서명 = p문서명
 			dlg.ShowDialog()
+			dlg.Dispose()
 
 		ElseIf is문자발송 Then
 			' The text-message preview gets a fixed document name plus the recipient name,
@@ -213,6 +215,7 @@ Public Class C이미지거래표
 			dlg.p문서명 = "거래표"
 			dlg.p지점이동공급자 = p지점이동공급자
 			dlg.ShowDialog()
+			dlg.Dispose()
 		End If
 	End Sub
 

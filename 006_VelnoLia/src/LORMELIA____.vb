@@ -307,6 +307,7 @@ Partial Public Class ValraTraCredit
             s.autoCenter = True
             s.is중간범위인쇄 = True
             s.ShowDialog()
+            s.Dispose()
 
         End If
 

@@ -482,6 +482,7 @@ Public Class 대용라벨_제품카드
         eForm2.autoCenter = True
         eForm2.is중간범위인쇄 = True
         eForm2.ShowDialog()
+        eForm2.Dispose()
 
 
     End Sub

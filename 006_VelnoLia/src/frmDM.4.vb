@@ -313,6 +313,7 @@ Partial Public Class frmDM
         F라벨.autoCenter = False
         F라벨.is중간범위인쇄 = True
         F라벨.ShowDialog()
+        F라벨.Dispose()
     End Sub
 
 

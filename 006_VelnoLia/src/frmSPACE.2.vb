@@ -336,6 +336,7 @@ Partial Public Class frmSPACE
             vp.nOutMargH = qqw
             vp.nOutMargB = qqx
             vp.ShowDialog()
+            vp.Dispose()
             Exit Sub
         Else '프린터 바로지정
             Me.PrtDlg.Document = pd
@@ -490,7 +491,7 @@ Partial Public Class frmSPACE
             vp.nOutMargV = qqv
             vp.nOutMargH = qqw
             vp.nOutMargB = qqx
-            vp.ShowDialog() : Exit Sub
+            vp.ShowDialog() : vp.Dispose() : Exit Sub
         End If
         Me.PrtDlg.Document = pd
         ' With no valid configured printer the job goes to the document's current printer, because

@@ -97,7 +97,7 @@ Partial Public Class frmSPACE
 
         If nrow = 2 Then
             qrh = True
-            up하단조정.Value = CDec(Fp세금_합계금액.Sheets(0).Rows(2).Height)
+            up하단조정.Value = Math.Max(up하단조정.Minimum, Math.Min(up하단조정.Maximum, CDec(Fp세금_합계금액.Sheets(0).Rows(2).Height)))
             qrh = False
             Return
         End If
@@ -134,7 +134,7 @@ Partial Public Class frmSPACE
         ' when up왼쪽여백 is updated.
         If ncol = 0 Then
             qrh = True
-            up왼쪽여백.Value = CDec(Fp세금_합계금액.Sheets(0).Columns(0).Width)
+            up왼쪽여백.Value = Math.Max(up왼쪽여백.Minimum, Math.Min(up왼쪽여백.Maximum, CDec(Fp세금_합계금액.Sheets(0).Columns(0).Width)))
             qrh = False
             Return
         End If
@@ -217,7 +217,7 @@ Partial Public Class frmSPACE
 
         If nrow = 18 Then
             qrh = True
-            up하단조정.Value = CDec(Fp거래_품목.Sheets(0).Rows(18).Height)
+            up하단조정.Value = Math.Max(up하단조정.Minimum, Math.Min(up하단조정.Maximum, CDec(Fp거래_품목.Sheets(0).Rows(18).Height)))
             qrh = False
             Return
         End If
@@ -348,6 +348,7 @@ Partial Public Class frmSPACE
                 Fpv1.nOutMargH = qqw
                 Fpv1.nOutMargB = qqx
                 Fpv1.ShowDialog()
+                Fpv1.Dispose()
 
                 qrs()
             ' This case calls qro and then qrr before printing. It is the only case that forwards
@@ -383,6 +384,7 @@ Partial Public Class frmSPACE
                 Fpv5.nOutMargH = qqw
                 Fpv5.nOutMargB = qqx
                 Fpv5.ShowDialog()
+                Fpv5.Dispose()
 
                 qrt()
             ' qrp is called with True. This case prints only Fp회계전표 with qqs.
@@ -407,6 +409,7 @@ Partial Public Class frmSPACE
                 Fpv7.nOutMargH = qqw
                 Fpv7.nOutMargB = qqx
                 Fpv7.ShowDialog()
+                Fpv7.Dispose()
 
                 qru()
         End Select

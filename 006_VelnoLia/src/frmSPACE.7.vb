@@ -214,7 +214,7 @@ Partial Public Class frmSPACE
         Dim ab As Integer = b.ColumnList(0).xxx()
         If ab = 0 Then '왼쪽 여백
             qrh = True
-            up왼쪽여백.Value = Fp회계전표.Sheets(0).Columns(0).Width
+            up왼쪽여백.Value = Math.Max(up왼쪽여백.Minimum, Math.Min(up왼쪽여백.Maximum, CDec(Fp회계전표.Sheets(0).Columns(0).Width)))
             qrh = False
         End If
     End Sub
@@ -245,7 +245,7 @@ Partial Public Class frmSPACE
         ' dragging row 24 does nothing.
         If ab = abB Then '하단조정
             qrh = True
-            up하단조정.Value = Fp회계전표.Sheets(0).Rows(abB).Height
+            up하단조정.Value = Math.Max(up하단조정.Minimum, Math.Min(up하단조정.Maximum, CDec(Fp회계전표.Sheets(0).Rows(abB).Height)))
             qrh = False
         End If
     End Sub

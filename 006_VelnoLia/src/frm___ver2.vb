@@ -210,6 +210,7 @@ Public Class frm거래표_4등분농수산
 
             PV.autoCenter = False
             PV.ShowDialog()
+            PV.Dispose()
 
         Else
 
