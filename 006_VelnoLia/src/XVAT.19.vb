@@ -499,6 +499,7 @@ Partial Public Class XVAT
                                 Next K
                             Next iik
 
+                            Dim oXL As Excel.ApplicationClass = Nothing
                             Try
                                 '------------------------------------------------------[ EXCEL OUTPUT ]
                                 Dim SN As String
@@ -506,7 +507,7 @@ Partial Public Class XVAT
                                 ' the last output column.
                                 SN = F엑셀컬럼문자(objData.GetUpperBound(1) + 1)
 
-                                Dim oXL As New Excel.ApplicationClass
+                                oXL = New Excel.ApplicationClass
                                 Dim oWB As Excel.Workbook
                                 Dim oSheet As Excel.Worksheet
 
@@ -568,6 +569,12 @@ Partial Public Class XVAT
                                 End If
 
                             Catch ex As Exception
+                                If oXL IsNot Nothing Then
+                                    Try
+                                        oXL.Quit()
+                                    Catch
+                                    End Try
+                                End If
                                 ' Interop errors are both reported through F에러리포트 with the
                                 ' handler name and shown to the user together with the target
                                 ' path.

@@ -224,6 +224,7 @@ Public Class frmEMAIL
             End If
             For Each sv받는사람주소 As String In sv받는사람
                 Dim o메일 As New Global.System.Net.Mail.MailMessage(New MailAddress(sv보내는사람.Trim), New MailAddress(sv받는사람주소))
+                Try
                 o메일.SubjectEncoding = System.Text.Encoding.UTF8
                 o메일.BodyEncoding = System.Text.Encoding.UTF8
                 o메일.Subject = sv제목.Trim()
@@ -249,7 +250,6 @@ Public Class frmEMAIL
                         End If
                     Next
                 End If
-                Try
                     If Not ck사용자SMTP.Checked Then
                         If Smtp송신(o메일, True) = False Then Return False
                     ElseIf Smtp송신_사용자(o메일, True) = False Then
@@ -378,7 +378,7 @@ Public Class frmEMAIL
         ' 파라메타로 받은 설정으로 메일을 송신합니다.
         Try
 
-            Dim SmtpServer As New SmtpClient()
+            Using SmtpServer As New SmtpClient()
             SmtpServer.Host = txtHost.Text.ToString
             SmtpServer.Port = System.Convert.ToInt16(txtPort.Text.ToString())
             If chkSSL.CheckState = CheckState.Checked Then
@@ -389,6 +389,7 @@ Public Class frmEMAIL
             SmtpServer.UseDefaultCredentials = False
             SmtpServer.Credentials = New System.Net.NetworkCredential(txtID.Text.ToString(), txtPWD.Text.ToString())
             SmtpServer.Send(o메일)
+            End Using
             Return True
         Catch ex As Exception
             '에러 메세지 로깅

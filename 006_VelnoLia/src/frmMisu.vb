@@ -321,7 +321,10 @@ ORDER BY MISUSTAT
                                     End Sub))
 
         BAR_진행("계산프로그램 미수미지급처리")
+        Dim iTR1 As Integer, isOK As Boolean, sMISUSTAT As String, iCA As Integer
+        Dim MREC잡이익차이s As Integer = fMISU변환
         oConn1 = New OleDbConnection(ConnStr)
+        Try
         oConn1.Open()
 
         BAR_진행("서버 계정과목분류 MaxIndex 읽기")
@@ -337,8 +340,6 @@ ORDER BY MISUSTAT
         ' codes the aggregation can mark.
         ReDim itEMctr1(MINDEX) : ReDim itEMctr2(MIBASE) : ReDim itEMctr2Ma(x계정최대인덱스)
 
-        Dim iTR1 As Integer, isOK As Boolean, sMISUSTAT As String, iCA As Integer
-        Dim MREC잡이익차이s As Integer = fMISU변환
         If svFJEGO = 1 Then
             myCMD.CommandText = ""
             fMISU변환 = myCMD.ExecuteScalar()
@@ -467,7 +468,9 @@ ORDER BY MISUSTAT
             Next iTR1
         End If
 
-        oConn1.Close()
+        Finally
+            oConn1.Close()
+        End Try
         Me.Invoke(New MethodInvoker(Sub()
                                         pb시디.Visible = False : lbTIME.Visible = False
                                         tmBar.Enabled = False

@@ -368,6 +368,7 @@ Partial Public Class frmMisuJego
             ds = New DataSet
 
             oCon1 = New OleDbConnection(oDr.ConnStr)
+            Try
             oCon1.Open()
 
             ' svFJEGO = 1 turns item tracking on. Without it, no item storage, item table or stock
@@ -488,7 +489,9 @@ Partial Public Class frmMisuJego
                 End If
             End If
 
-            oCon1.Close()
+            Finally
+                oCon1.Close()
+            End Try
 
             ' True only when every month returned True.
             F무화면실행 = TEMP

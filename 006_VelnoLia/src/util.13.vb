@@ -53,7 +53,7 @@ Partial Module util
     oCmd.Parameters("CHTIMEORG").Value = ""
     oCmd.Parameters("READTIME").Value = 0
     oCmd.Parameters("ID").Value = ""
-    oCmd.Parameters("FILE").Value = Nothing
+    oCmd.Parameters("FILE").Value = DBNull.Value
     ' The WEBID column holds the sms argument, which is empty unless the caller passes one.
     oCmd.Parameters("WEBID").Value = sms
 

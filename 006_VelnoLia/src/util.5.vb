@@ -16,7 +16,7 @@ Partial Module util
         ' 도움 : [루틴] 네트웍 연결 상태 확인 : apdo
         '***************************************************************************
 
-        Dim lFlags As Int64
+        Dim lFlags As Integer
         If apdo(lFlags) = 0 Then IsNetworkAvailable = False Else IsNetworkAvailable = True
     End Function
 

@@ -6,7 +6,7 @@ Partial Module util
   Public Function FlashWindow(ByVal hwnd As Integer, ByVal bInvert As Integer) As Integer
   End Function
 
-  Private Declare Function apdo Lib "Sensapi" Alias "IsNetworkAlive" (ByRef p0 As Long) As Long
+  Private Declare Function apdo Lib "Sensapi" Alias "IsNetworkAlive" (ByRef p0 As Integer) As Integer
 
   Public Declare Auto Function GetVolumeInformation Lib "kernel32.dll" Alias "GetVolumeInformationA" (ByVal lpRootPathName As String, ByVal lpVolumeNameBuffer As String, ByVal nVolumeNameSize As Long, ByRef lpVolumeSerialNumber As Long, ByRef lpMaximumComponentLength As Long, ByRef lpFileSystemFlags As Long, ByVal lpFileSystemNameBuffer As String, ByVal nFileSystemNameSize As Long) As Long
 
