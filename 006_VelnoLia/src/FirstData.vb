@@ -112,16 +112,15 @@ Public Class FirstData
   End Sub
 
   ''' <summary>
-  ''' Turns each character into the hex digits of its Asc code and joins them with no separator or
-  ''' zero padding. For example, "A1" gives 41 and 31, so "4131". A character below 0x10 gives a
-  ''' single digit: a tab gives "9". An empty string returns an empty result, and Nothing throws on
-  ''' Data.Length.
+  ''' Turns each character into the hex digits of its Asc code and joins them, at least two digits
+  ''' each, with no separator. For example, "A1" gives 41 and 31, so "4131"; a tab gives "09". An
+  ''' empty string returns an empty result, and Nothing throws on Data.Length.
   ''' </summary>
   Public Function 제어_변환(ByVal Data As String) As String
     Dim sm As String = ""
     Dim s1 As String
     Do While Data.Length > 0
-      s1 = Hex(Asc(Data.Substring(0, 1).ToString))
+      s1 = Hex(Asc(Data.Substring(0, 1).ToString)).PadLeft(2, "0"c)
       ' A character whose Asc value is negative comes back from Hex as eight digits starting with
       ' FFFF. Only the low four digits are kept, so every character contributes at most four hex
       ' digits.
@@ -205,16 +204,16 @@ Public Class FirstData
     Return "00" & result.Substring(0, 2).ToString
   End Function
   ''' <summary>
-  ''' Cuts by byte count in code page 949 (ks_c_5601-1987), not by character count. The first b바이트
-  ''' bytes are decoded and re-encoded. If the byte count no longer matches, the slice takes one
-  ''' extra byte so that a split two-byte character is not cut. The check always measures from byte
-  ''' 0, whatever b시작 is. The input must hold at least b시작 plus the returned byte count, or
-  ''' GetString throws. For example, "ABCDEFGHIJ" with 0 and 8 gives "ABCDEFGH".
+  ''' Cuts by byte count in code page 949 (ks_c_5601-1987), not by character count. The b바이트
+  ''' bytes from b시작 are decoded and re-encoded. If the byte count no longer matches, the slice
+  ''' takes one extra byte so that a split two-byte character is not cut. The input must hold at
+  ''' least b시작 plus the returned byte count, or GetString throws. For example, "ABCDEFGHIJ" with
+  ''' 0 and 8 gives "ABCDEFGH".
   ''' </summary>
   Private Function gs바이트기준자르기(ByVal a As String, ByVal b시작 As Integer, ByVal b바이트 As Integer) As String
     Dim enc As Encoding = Encoding.GetEncoding("ks_c_5601-1987")
     Dim result1() As Byte = enc.GetBytes(a)
-    Dim resultStr1 As String = enc.GetString(result1, 0, b바이트)
+    Dim resultStr1 As String = enc.GetString(result1, b시작, b바이트)
 
     Dim resultInt As Integer = enc.GetBytes(resultStr1).Length
     If b바이트 = resultInt Then

@@ -25,7 +25,8 @@ Partial Public Class PDA
 	Dim vStartTIME As Integer
 
 	Private Sub F최종매출특별단가변환()
-		Cursor = Cursors.WaitCursor
+		Try
+		Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.WaitCursor))
 
 		Dim da3 As System.Data.OleDb.OleDbDataAdapter, myCB As System.Data.OleDb.OleDbCommandBuilder
 		Dim myConn As System.Data.OleDb.OleDbConnection
@@ -102,10 +103,10 @@ Partial Public Class PDA
 		Call F최종매출단가만들기("고정키")
 		' The maximum is the key table's row count at this point. vProgPosi goes up by one per
 		' row, so it reaches the maximum exactly on the last row.
-		Me.PBar1.Maximum = dt키변환테이블.Rows.Count
+		Me.Invoke(New MethodInvoker(Sub() Me.PBar1.Maximum = dt키변환테이블.Rows.Count))
 
 		vProgPosi = 0
-		Me.Cursor = Cursors.Arrow
+		Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Arrow))
 		Dim jj As Integer
 		Dim v영업소키 As Integer, v제품키 As Integer
 		Dim dr3 As DataRow
@@ -153,6 +154,11 @@ Partial Public Class PDA
 		' All edits and new rows are written in one Update call after the loop, so nothing reaches
 		' the database until every key row has been processed.
 		da3.Update(dt3)
+		Catch ex As Exception When Not TypeOf ex Is System.Threading.ThreadAbortException
+			vFinished = True
+			MsgBox(ex.Message, MsgBoxStyle.OkOnly, "최종매출특별단가변환")
+			Exit Sub
+		End Try
 		' Setting this flag makes the next Timer1 tick call F진행현황끝(False), which stops the timer
 		' and re-enables the controls.
 		vFinished = True

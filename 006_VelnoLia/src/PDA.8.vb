@@ -222,7 +222,7 @@ Partial Public Class PDA
 
         ar거래처번호거품번 = New ArrayList
 
-        PBar1.Maximum = dtMain.Rows.Count
+        Me.Invoke(New MethodInvoker(Sub() PBar1.Maximum = dtMain.Rows.Count))
         aisa = 0
 
         For cDD = 0 To dtMain.DefaultView.Count - 1

@@ -354,6 +354,7 @@ Partial Public Class XMEMO_editNew
         Try
             Using fileStream As New MemoryStream(mem사진, 0, mem사진.Length)
                 fileStream.Write(mem사진, 0, mem사진.Length)
+                fileStream.Position = 0
                 img사진 = Image.FromStream(fileStream, True)
                 img사진작은것 = XMEMO.ResizeImage(img사진, New System.Drawing.Size(77, 60), False)
                 Dim fileStream2 As New MemoryStream

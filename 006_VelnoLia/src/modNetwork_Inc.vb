@@ -374,11 +374,11 @@ Partial Public Class C카드단말기
     End Function
 
     Private Function Get1900년도(s년도 As String) As String
-        ' Apostrophes, 년 and 월 are removed and the text trimmed. A leading "19" keeps the first
-        ' four characters, otherwise "19" is put before the first two, so "'85년" gives "1985".
-        ' Fewer than two characters left makes Substring throw.
+        ' Apostrophes, 년 and 월 are removed and the text trimmed. A leading "19" with four or more
+        ' characters keeps the first four, otherwise "19" is put before the first two, so "'85년"
+        ' gives "1985". Fewer than two characters left makes Substring throw.
         Dim s값 As String = Replace(Replace(Replace(s년도, Chr(39), ""), "년", ""), "월", "").ToString.Trim
-        If s값.Substring(0, 2) = "19" Then
+        If s값.Length >= 4 AndAlso s값.Substring(0, 2) = "19" Then
             Return s값.Substring(0, 4).ToString
         Else
             Return "19" + s값.Substring(0, 2).ToString

@@ -93,14 +93,18 @@ Public Class C닷넷버전
 
         Dim 버전얻기Reg As Microsoft.Win32.RegistryKey
 
-        버전얻기Reg = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, "").OpenSubKey(sRegKRoot)
+        Using 기본키 As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, "")
+            버전얻기Reg = 기본키.OpenSubKey(sRegKRoot)
+        End Using
 
         ' A missing key or a missing Release value falls through to the fixed non-empty text
         ' below.
-        If (Not 버전얻기Reg Is Nothing) AndAlso 버전얻기Reg.GetValue("Release") IsNot Nothing Then
-            현재버전 = Release순번을45버전얻기(버전얻기Reg.GetValue("Release"))
-            Return 현재버전
-        End If
+        Using 버전얻기Reg
+            If (Not 버전얻기Reg Is Nothing) AndAlso 버전얻기Reg.GetValue("Release") IsNot Nothing Then
+                현재버전 = Release순번을45버전얻기(버전얻기Reg.GetValue("Release"))
+                Return 현재버전
+            End If
+        End Using
         Return "설치되지 않음(LEVEL 1)"
     End Function
 

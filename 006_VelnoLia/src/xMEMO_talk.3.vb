@@ -80,7 +80,12 @@ Partial Public Class xMEMO_talk
 						팝업문자 = "" & .Item("") & "" & .Item("")
 						' Comparing first avoids reassigning the label text on every refresh.
 						If 팝업문자 <> lb팝업메시지.Text Then
-							lb팝업메시지.Text = 팝업문자
+							If lb팝업메시지.InvokeRequired Then
+								Dim 팝업 As String = 팝업문자
+								lb팝업메시지.BeginInvoke(New MethodInvoker(Sub() lb팝업메시지.Text = 팝업))
+							Else
+								lb팝업메시지.Text = 팝업문자
+							End If
 						End If
 						' The notice is taken only when the row's number exceeds
 						' config.svID최근긴급메모, which is then raised, so each notice is reported once

@@ -277,9 +277,12 @@ Partial Public Class xMEMO_talk
                             Dim mStream As New System.IO.MemoryStream(data, 0, data.Length)
                             Using (mStream)
                                 mStream.Write(data, 0, data.Length)
+                                mStream.Position = 0
                                 ' The second argument asks Image.FromStream to apply any colour
                                 ' management data embedded in the image.
-                                img = Image.FromStream(mStream, True)
+                                Using src As Image = Image.FromStream(mStream, True)
+                                    img = New Bitmap(src)
+                                End Using
                             End Using
 
                             fpS.Cells(rowPos, auok.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829718), True, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829730)
