@@ -443,4 +443,61 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The deposit list's year buttons (vbOrder입금내역, bt금년 and bt전년) set the range to 1 January .. 31 December of
+    ''' the screen's year, then of the year before.
+    ''' </summary>
+    <Fact>
+    Public Sub 입금내역_금년과_전년은_1월1일부터_12월31일()
+        Using f As New vbOrder입금내역()
+            GetType(vbOrder입금내역).GetField("dtInit", NP).SetValue(f, New Date(2024, 5, 12))
+            GetType(vbOrder입금내역).GetMethod("bt금년_Click", NP).Invoke(f, New Object() {f, EventArgs.Empty})
+            Assert.Equal({New Date(2024, 1, 1), New Date(2024, 12, 31)}, {f.dt1.Value.Date, f.dt2.Value.Date})
+            GetType(vbOrder입금내역).GetMethod("bt전년_Click", NP).Invoke(f, New Object() {f, EventArgs.Empty})
+            Assert.Equal({New Date(2023, 1, 1), New Date(2023, 12, 31)}, {f.dt1.Value.Date, f.dt2.Value.Date})
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The account picker (frmGURSEL2, as the slip's account lookups open it with no row chosen) returns no account
+    ''' and stays open when OK is pressed with no row selected.
+    ''' </summary>
+    <Fact>
+    Public Sub 계정선택창_선택없이_확인하면_계정을_돌려주지_않는다()
+        Using f As New frmGURSEL2(0, False) With {.MARRNO = {5, 7}, .MARR = {"0005 현금", "0007 예금"}}
+            f.ListView1.Items.Add("005").SubItems.Add("0005 현금")
+            f.ListView1.Items.Add("007").SubItems.Add("0007 예금")
+            GetType(frmGURSEL2).GetMethod("bt확인_Click", NP).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+            Assert.Equal(0, f.nReturn)
+            Assert.Equal(DialogResult.None, f.DialogResult)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The special-price screen (frm특별단가_대분류할인률) stores a category rate typed for a customer once, in 할인률 (단가
+    ''' under setting 25), and a second save of another rate updates that row.
+    ''' </summary>
+    <Fact>
+    Public Sub 대분류할인률_두번_저장해도_한행에_입력값이_남는다()
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE 대분류_특별단가관리변환 (대분류코드 INTEGER, 대분류명 TEXT(50), 상세여부 INTEGER, 거래처코드 INTEGER, 단가 DOUBLE, 할인률 DOUBLE, 등록일자 INTEGER)")
+        ProgramStart.Run(config.ConnStr, "INSERT INTO 대분류_특별단가관리변환 (대분류코드,대분류명,상세여부,거래처코드,단가,할인률) VALUES (3,'음료',0,0,0,0)")
+        Dim f As New frm특별단가_대분류할인률 With {.mCust = 7}
+        Try
+            f.Show()
+            f.GetType().GetMethod("상세변환조회", NP).Invoke(f, Nothing)
+            For Each typed As String In {"12.5", "15"}
+                f.Fps대분류.Cells(0, 2).Text = typed
+                f.Fps대분류.Cells(0, 4).Text = "<변경>"
+                SetField(f, "m대분류상세수정", True)
+                f.F자료저장()
+            Next
+            Dim column As String = If(util.cfg숫자("cfgPRICE_SELECTIVE", ":", "") = 25, "단가", "할인률")
+            Assert.Equal(1, CInt(ProgramStart.Run(config.ConnStr, "SELECT COUNT(*) FROM 대분류_특별단가관리변환 WHERE 거래처코드=7")))
+            Assert.Equal(15.0, CDbl(ProgramStart.Run(config.ConnStr, "SELECT " & column & " FROM 대분류_특별단가관리변환 WHERE 거래처코드=7")))
+        Finally
+            f.Dispose()
+            ProgramStart.Run(config.ConnStr, "DROP TABLE 대분류_특별단가관리변환")
+        End Try
+    End Sub
+
 End Class

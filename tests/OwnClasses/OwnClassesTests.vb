@@ -433,4 +433,34 @@ Public Class OwnClassesTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' MONTHCH2 moves the month of a DTOC date ("yyyy-MM-dd", as the ledger and close screens pass it) one on, or one
+    ''' back with "DECREASE", whatever the clock says.
+    ''' </summary>
+    <Fact>
+    Public Sub 월이동은_주어진_달에서_한달씩_움직인다()
+        Assert.Equal("2024-06", util.MONTHCH2("2024-05-15"))
+        Assert.Equal("2024-04", util.MONTHCH2("2024-05-15", "DECREASE"))
+    End Sub
+
+    ''' <summary>
+    ''' A question to the head office without a screen capture (util.F메신저처리, as the desk's messenger sends it) is
+    ''' stored in the host's T96 with each value in its own column.
+    ''' </summary>
+    <Fact>
+    Public Sub 본사문의가_입력한_칸에_기록된다()
+        Dim host As String = config.HostConnStr, hostOK As Boolean = config.is호스트OK, getDate As String = config.StrGetDate
+        config.HostConnStr = config.ConnStr : config.is호스트OK = True : config.StrGetDate = "'2024-01-02'"
+        ProgramStart.Run(config.ConnStr, "CREATE TABLE T96 (autokey COUNTER, 상호 VARCHAR(50), 사업자등록번호 VARCHAR(50), 전화번호 VARCHAR(50), CPU VARCHAR(50), writer VARCHAR(50), writera VARCHAR(50), content MEMO, contenta MEMO, 일자 VARCHAR(20), 처리예정일 VARCHAR(20), 신청년월 VARCHAR(50), state VARCHAR(50), 시리얼번호 INTEGER, 기관설정 VARCHAR(50), CLIPIMAGE LONGBINARY)")
+        Try
+            util.F메신저처리("문의", "홍길동", "접수", "", "", "가나상사", p사업번호:="1234567890", p전화:="0212345678", pCPU:="CPU1")
+            For Each column In {"상호=가나상사", "writer=홍길동", "content=문의", "state=접수"}
+                Assert.Equal(column.Split("="c)(1), ProgramStart.Run(config.ConnStr, "SELECT " & column.Split("="c)(0) & " FROM T96"))
+            Next
+        Finally
+            ProgramStart.Run(config.ConnStr, "DROP TABLE T96")
+            config.HostConnStr = host : config.is호스트OK = hostOK : config.StrGetDate = getDate
+        End Try
+    End Sub
+
 End Class
