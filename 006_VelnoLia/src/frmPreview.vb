@@ -525,12 +525,10 @@ Public Class frmPREVIEW
         ' number i and today's date, is written by relative path and is uploaded right away.
         ' An existing name moves the number on to the next free one.
         For Each fi As System.IO.FileInfo In directoryInfo.GetFiles("*거래명세서.pdf")
-            i = i + 1
-            strFilename = strFirst & "_" & Format(Now, "yyyyMMdd") & "순" & STRZERO(i, 3) & "인터넷.pdf"
-            Do While System.IO.File.Exists(strFilename)
+            Do
                 i = i + 1
                 strFilename = strFirst & "_" & Format(Now, "yyyyMMdd") & "순" & STRZERO(i, 3) & "인터넷.pdf"
-            Loop
+            Loop While System.IO.File.Exists(strFilename)
             System.IO.File.Copy(fi.FullName, strFilename)
             aFilelist.Add(strFilename)
             ftp.UploadFile(strFilename)

@@ -301,13 +301,8 @@ Partial Public Class frmSPACE
         Me.Fp거래_품목48.Sheets(0).Cells(Me.Fp거래_품목48S.RowCount - 1, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 
         If util.cfg숫자("보관용", "인쇄", "") >= 1 Then
-
-            If util.cfg숫자("보관용", "인쇄", "") >= 1 Then
-
-
-                Me.Fp거래_품목.Sheets(0).Columns(6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-                Me.Fp거래_품목48.Sheets(0).Columns(6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-            End If
+            Me.Fp거래_품목.Sheets(0).Columns(6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+            Me.Fp거래_품목48.Sheets(0).Columns(6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         End If
 
         ' Only cell (2, 8) of the 상호 sheet gets qrf.

@@ -208,13 +208,11 @@ Partial Module util
 
             ' Smtp송신 catches and reports its own send errors and returns False, so this
             ' method's Catch only sees failures that happen while the message is being built.
-            If Not CBool(Smtp송신(m, is메시지)) Then
-                m.Dispose()
-                Return False
-            End If
+            Dim is송신 As Boolean = CBool(Smtp송신(m, is메시지))
             ' Disposing the message also disposes its attachments, which releases the attached
             ' file.
             m.Dispose()
+            If Not is송신 Then Return False
             If is메시지 Then
                 MsgBox("메일을 전송했읍니다." & p받는메일, MsgBoxStyle.Information, "메일전송")
             End If

@@ -450,7 +450,7 @@ Public Class HandlersTests
     <Fact>
     Public Sub 입금내역_금년과_전년은_1월1일부터_12월31일()
         Using f As New vbOrder입금내역()
-            GetType(vbOrder입금내역).GetField("dtInit", NP).SetValue(f, New Date(2024, 5, 12))
+            SetField(f, "dtInit", New Date(2024, 5, 12))
             GetType(vbOrder입금내역).GetMethod("bt금년_Click", NP).Invoke(f, New Object() {f, EventArgs.Empty})
             Assert.Equal({New Date(2024, 1, 1), New Date(2024, 12, 31)}, {f.dt1.Value.Date, f.dt2.Value.Date})
             GetType(vbOrder입금내역).GetMethod("bt전년_Click", NP).Invoke(f, New Object() {f, EventArgs.Empty})
