@@ -3,7 +3,7 @@
 # with Mono's ASP.NET: fastcgi-mono-server4 (Debian mono-fastcgi-server4) behind nginx. Debian's xsp4 4.2 does
 # not start under Mono 6.8 (TypeLoadException on Mono.Security.Protocol.Tls, mono/mono#18500); the FastCGI
 # server is the same Mono.WebServer code without that TLS part.
-#   web/start.sh [VelnoLia build folder]   start (default: 006_VelnoLia/src/bin/<config>/net48), wait until it answers
+#   web/start.sh [VelnoLia build folder]   start (default: VelnoLia/src/bin/<config>/net48), wait until it answers
 #   web/start.sh stop                      stop what a start began
 # The site is put together in $VELNOLIA_WEB_RUN (default /tmp/velnolia-web): the .asmx files, Global.asax and web.config of
 # this folder, and bin/ holding the built VelnoLia.exe with the assemblies beside it.
@@ -26,8 +26,8 @@ stop() {
 
 if [ "$1" = "stop" ]; then stop; exit 0; fi
 
-BUILD=${1:-$(ls -d "$HERE"/../006_VelnoLia/src/bin/*/net48 2>/dev/null | head -1)}
-if [ ! -f "$BUILD/VelnoLia.exe" ]; then echo "VelnoLia.exe not found in '$BUILD': build 006_VelnoLia first" >&2; exit 1; fi
+BUILD=${1:-$(ls -d "$HERE"/../VelnoLia/src/bin/*/net48 2>/dev/null | head -1)}
+if [ ! -f "$BUILD/VelnoLia.exe" ]; then echo "VelnoLia.exe not found in '$BUILD': build VelnoLia first" >&2; exit 1; fi
 
 stop
 rm -rf "$RUN/site"

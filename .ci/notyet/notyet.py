@@ -5,7 +5,7 @@
 A class is all the files that declare it (pieces X.vb, X.2.vb, X.Designer.vb ...); files sharing a class go together."""
 import glob, json, os, re, subprocess, sys, tempfile
 ROOT = os.path.dirname(os.path.dirname(os.path.dirname(os.path.abspath(__file__))))
-SRC = os.path.join(ROOT, '006_VelnoLia', 'src')
+SRC = os.path.join(ROOT, 'VelnoLia', 'src')
 PROJ = os.path.join(SRC, 'VelnoLia.vbproj')
 WORK = os.path.join(tempfile.gettempdir(), 'velnolia-notyet')
 BEGIN = '  <ItemGroup Label="NotYetCompiling">'

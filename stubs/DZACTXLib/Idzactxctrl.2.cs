@@ -1,5 +1,5 @@
 // Stand-in for the rest of the zip ActiveX control's interop types (DZACTXLib): the properties of Idzactxctrl that
-// Axdzactxctrl calls, which 002_DZACTXLib does not hold; DispIds and types as the wrapper gives them.
+// Axdzactxctrl calls, which DZACTXLib does not hold; DispIds and types as the wrapper gives them.
 using System.Runtime.InteropServices;
 
 namespace DZACTXLib

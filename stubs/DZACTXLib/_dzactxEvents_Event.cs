@@ -1,5 +1,5 @@
 // Stand-in for the rest of the zip ActiveX control's interop types (DZACTXLib): the event interface that
-// _dzactxEvents_EventProvider implements and the handler delegates it and _dzactxEvents_SinkHelper use, which 002_DZACTXLib does not hold.
+// _dzactxEvents_EventProvider implements and the handler delegates it and _dzactxEvents_SinkHelper use, which DZACTXLib does not hold.
 using System;
 using System.Runtime.InteropServices;
 

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress XtraWizard control (no registry here serves it): a WinForms panel that shows one page at a time under its title, with Help/Back/Next/Cancel/Finish buttons, and only the members the setup wizard (003_ElsaRen) calls.
+' Stand-in for the DevExpress XtraWizard control (no registry here serves it): a WinForms panel that shows one page at a time under its title, with Help/Back/Next/Cancel/Finish buttons, and only the members the setup wizard (ElsaRen) calls.
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms

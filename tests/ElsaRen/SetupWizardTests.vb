@@ -107,7 +107,7 @@ Public Class SetupWizardTests
             Sub(w, btNext)
                 ' The setup's own folder (F실행폴더, the one ElsaRen.exe starts from) is its build output, not the test host's.
                 GetType(ElsaRen.SetupWizard).GetField("F실행폴더", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(w,
-                    Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "003_ElsaRen", "src", "bin", "Debug", "net48")) & Path.DirectorySeparatorChar)
+                    Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "ElsaRen", "src", "bin", "Debug", "net48")) & Path.DirectorySeparatorChar)
                 w.btnDemo.PerformClick()
                 w.rd동의함.Checked = True
                 btNext.PerformClick()

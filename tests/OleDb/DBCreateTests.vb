@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' The setup's own table creation (003_ElsaRen DBCreate.DBCreate1) run the way SetupWizard's
+''' The setup's own table creation (ElsaRen DBCreate.DBCreate1) run the way SetupWizard's
 ''' MakeYearTable runs it, on a new database file made through ADOX.
 ''' </summary>
 Public Class DBCreateTests

@@ -173,8 +173,8 @@ Friend Module ProgramStart
                 cmd.CommandText = DBCreate.DBCreate1(t)
                 cmd.ExecuteNonQuery()
             Next
-            ' The main program's tables that no code creates ship with it as 006_VelnoLia/src/LORMELIA.sql, one statement a line.
-            For Each t In IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ProgramStart).Assembly.Location), "..", "..", "..", "..", "006_VelnoLia", "src", "LORMELIA.sql"))
+            ' The main program's tables that no code creates ship with it as VelnoLia/src/LORMELIA.sql, one statement a line.
+            For Each t In IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ProgramStart).Assembly.Location), "..", "..", "..", "..", "VelnoLia", "src", "LORMELIA.sql"))
                 If t.StartsWith("CREATE") Then cmd.CommandText = t : cmd.ExecuteNonQuery()
             Next
         End Using

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Makes dr.mdb, the database the setup unpacks from LormeLia.zip (F자료압축풀기) and then works on: every table of
-''' the setup's DBCreate, the main program's tables that no code creates (006_VelnoLia/src/LORMELIA.sql, one
+''' the setup's DBCreate, the main program's tables that no code creates (VelnoLia/src/LORMELIA.sql, one
 ''' statement a line), and ACC00, the accounts MakeYearTable copies into each new year's ACC table, with the columns
 ''' of the ACC05 template and no rows. Arguments: the file to make, the path of LORMELIA.sql.
 ''' </summary>
