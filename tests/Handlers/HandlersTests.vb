@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
-''' Issue 11: events that no code handled. Each screen is made the way the program makes it, shown
+''' Events that no code handled. Each screen is made the way the program makes it, shown
 ''' (under Xvfb), and its events are raised the way the control raises them: a click, a key, a
 ''' timer tick, a date change, a grid event.
 ''' </summary>

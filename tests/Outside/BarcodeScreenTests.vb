@@ -1,7 +1,7 @@
 Imports VelnoLia
 
 ''' <summary>
-''' Issue 7's barcode label screen behind the licence check: the stock menu's BARCODE screen opens
+''' The barcode label screen behind the licence check: the stock menu's BARCODE screen opens
 ''' through F폼실행 as a user with the stock rights, and its code39 test window (shown to the maker's
 ''' own sites) draws the code typed into it through BarcodeLib; the drawn picture is read back with ZXing.
 ''' </summary>

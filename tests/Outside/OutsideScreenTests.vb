@@ -2,7 +2,7 @@ Imports System.IO
 Imports VelnoLia
 
 ''' <summary>
-''' Issue 7 through the program's own code behind the licence check: the Backup screen zips the data
+''' Outside code through the program's own code behind the licence check: the Backup screen zips the data
 ''' and its restore path puts it back; the estimate print's Excel output draws the slip barcode into a
 ''' workbook that opens again; the screens of the telecom and browser stand-ins open and see no device.
 ''' </summary>

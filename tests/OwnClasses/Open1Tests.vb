@@ -1,7 +1,7 @@
 Imports VelnoLia
 
 ''' <summary>
-''' Issue 6's screens and issue 23's tax-invoice top-up dialog opened the way their callers open them, where a fault
+''' The program's own screens and the tax-invoice top-up dialog opened the way their callers open them, where a fault
 ''' that stopped them was mended.
 ''' </summary>
 Public Class Open1Tests

@@ -1,7 +1,7 @@
 Imports VelnoLia
 
 ''' <summary>
-''' The program's own classes that issue 6 wrote, through the screens and jobs that use them: the
+''' The program's own classes that were written from their callers, through the screens and jobs that use them: the
 ''' cash count of the POS (ucTextBoxE, NumStr), the POS settings kept in SetInfo.ini (clsModIni),
 ''' the windowless sheet of the web services (Cfps), the phone screen, the paper order, the memo
 ''' notice (ClsTaskBarNotifier), the question window of the Q&amp;A list and the PDF of mailed pages.

@@ -1,7 +1,7 @@
 Imports VelnoLia
 
 ''' <summary>
-''' The POS window of issue 6 that reads the POS database through clsDb (fmVatWrite) and the merchant's call log
+''' The POS window that reads the POS database through clsDb (fmVatWrite) and the merchant's call log
 ''' ValraTraDAM. The POS database is the one its settings name: the kind config.XDB ("Access") and the file
 ''' SetInfo.XdbDir, the setting "Dir" (the MDB file fmSetUp shows); here that is the program's own database.
 ''' The customer display (POS보조화면) opens on the second monitor.
