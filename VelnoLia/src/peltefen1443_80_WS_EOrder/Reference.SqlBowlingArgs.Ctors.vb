@@ -1,4 +1,4 @@
-' The constructors of four result holders of the peltefen1443_80_WS_EOrder proxy that the commit lacks (the other pieces are in Reference.2.vb), in the shape wsdl.exe generates.
+' The constructors of four result holders of the peltefen1443_80_WS_EOrder proxy that the commit lacks (the other pieces are in Reference.SqlBowlingArgs.vb), in the shape wsdl.exe generates.
 Option Strict Off
 Option Explicit On
 
