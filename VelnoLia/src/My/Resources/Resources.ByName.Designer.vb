@@ -9,7 +9,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 기억() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(기억), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(기억), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -19,7 +19,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 기억하지않음() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(기억하지않음), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(기억하지않음), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -29,7 +29,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 무료전용프로그램() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(무료전용프로그램), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(무료전용프로그램), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -39,7 +39,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 전표입력02_입금_GRN() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금_GRN), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금_GRN), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -49,7 +49,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 전표입력02_입금() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -59,7 +59,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 백업2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(백업2), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(백업2), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -69,7 +69,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 복구() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(복구), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(복구), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -79,7 +79,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property rr() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(rr), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(rr), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -89,7 +89,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property MysqlInsert() As String
             Get
-                Return ResourceManager.GetString(NameOf(MysqlInsert), ahgw)
+                Return ResourceManager.GetString(NameOf(MysqlInsert), LookupCulture)
             End Get
         End Property
     End Module

@@ -7,8 +7,8 @@ Namespace My.Resources
     
     Partial Friend Module Resources
         
-        ' ahgw is the culture of Resources.Designer.vb (resourceCulture), which Culture sets.
-        Private ReadOnly Property ahgw() As Global.System.Globalization.CultureInfo
+        ' LookupCulture is the culture of Resources.Designer.vb (resourceCulture), which Culture sets.
+        Private ReadOnly Property LookupCulture() As Global.System.Globalization.CultureInfo
             Get
                 Return resourceCulture
             End Get
@@ -19,7 +19,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877644), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877644), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -29,7 +29,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877674), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877674), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -39,7 +39,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877706), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877706), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -49,7 +49,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877738), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877738), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -59,7 +59,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877768), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877768), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -69,7 +69,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877800), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877800), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -79,7 +79,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877832), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877832), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -89,7 +89,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877862), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877862), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -99,7 +99,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877888), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877888), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -109,7 +109,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877920), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877920), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -119,7 +119,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877946), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877946), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -129,7 +129,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877974), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877974), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -139,7 +139,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878002), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878002), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -149,7 +149,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878028), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878028), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -159,7 +159,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878056), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878056), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -169,7 +169,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878084), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878084), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -179,7 +179,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878110), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878110), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -189,7 +189,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878138), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878138), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -199,7 +199,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878172), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878172), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -209,7 +209,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878200), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878200), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -219,7 +219,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878230), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878230), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -229,7 +229,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878260), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878260), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -239,7 +239,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878288), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878288), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -249,7 +249,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878318), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878318), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -259,7 +259,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878348), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878348), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -269,7 +269,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878376), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878376), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -279,7 +279,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878404), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878404), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -289,7 +289,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878438), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878438), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -299,7 +299,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878466), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878466), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -309,7 +309,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878496), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878496), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -319,7 +319,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878526), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878526), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -329,7 +329,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878554), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878554), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -339,7 +339,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878584), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878584), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -349,7 +349,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878614), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878614), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -359,7 +359,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_TL() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878642), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878642), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -369,7 +369,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878672), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878672), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -379,7 +379,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878702), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878702), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -389,7 +389,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878738), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878738), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -399,7 +399,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878768), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878768), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -409,7 +409,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878800), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878800), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -419,7 +419,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878832), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878832), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -429,7 +429,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878862), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878862), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -439,7 +439,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878894), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878894), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -449,7 +449,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878926), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878926), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -459,7 +459,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878956), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878956), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -469,7 +469,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878984), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878984), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -479,7 +479,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879018), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879018), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -489,7 +489,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879046), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879046), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -499,7 +499,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879076), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879076), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -509,7 +509,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879106), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879106), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -519,7 +519,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879134), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879134), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -529,7 +529,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879164), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879164), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -539,7 +539,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879194), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879194), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -549,7 +549,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879222), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879222), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -559,7 +559,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879250), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879250), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -569,7 +569,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879284), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879284), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -579,7 +579,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879312), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879312), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -589,7 +589,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879342), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879342), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -599,7 +599,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879372), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879372), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -609,7 +609,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879400), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879400), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property

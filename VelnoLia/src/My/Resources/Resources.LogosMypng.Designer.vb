@@ -10,7 +10,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property greenRB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882378), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882378), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -20,7 +20,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property greenRT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882396), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882396), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -30,7 +30,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property greenT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882414), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882414), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -40,7 +40,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property help() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882430), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882430), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -50,7 +50,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property help_hover() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882442), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882442), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -60,7 +60,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property icon_new화살표_Yellow1우() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882466), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882466), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -70,7 +70,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property icon_new화살표_yellow1좌() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882510), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882510), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -80,7 +80,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property Ipgum() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882554), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882554), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -90,7 +90,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property Logo() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882568), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882568), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -100,7 +100,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logo_black2019() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882580), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882580), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -110,7 +110,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logo_blue2019() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882612), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882612), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -120,7 +120,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logo_white2019() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882642), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882642), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -130,7 +130,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logotop1() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882674), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882674), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -140,7 +140,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logotop2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882694), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882694), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -150,7 +150,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property MAIL01B() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882714), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882714), LookupCulture)
                 Return CType(obj,System.Drawing.Icon)
             End Get
         End Property
@@ -160,7 +160,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property MDBnew복구() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882732), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882732), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -170,7 +170,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng_default() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882752), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882752), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -180,7 +180,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng_defaultS() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882782), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882782), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -190,7 +190,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng10() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882814), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882814), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -200,7 +200,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng107() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882832), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882832), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -210,7 +210,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng107S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882852), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882852), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -220,7 +220,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng10S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882874), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882874), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -230,7 +230,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng11() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882894), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882894), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -240,7 +240,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng111() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882912), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882912), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -250,7 +250,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng111S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882932), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882932), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -260,7 +260,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng112() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882954), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882954), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -270,7 +270,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng112S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882974), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882974), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -280,7 +280,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng11S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882996), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882996), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -290,7 +290,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng12() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883016), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883016), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -300,7 +300,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng129() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883034), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883034), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -310,7 +310,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng129S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883054), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883054), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -320,7 +320,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng12S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883076), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883076), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -330,7 +330,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng13() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883096), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883096), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -340,7 +340,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng13S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883114), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883114), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -350,7 +350,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng14() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883134), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883134), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -360,7 +360,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng14S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883152), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883152), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -370,7 +370,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng175() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883172), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883172), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -380,7 +380,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng175S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883192), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883192), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -390,7 +390,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng176() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883214), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883214), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -400,7 +400,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng176S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883234), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883234), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -410,7 +410,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng18() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883256), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883256), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -420,7 +420,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng20() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883274), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883274), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -430,7 +430,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng20S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883292), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883292), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -440,7 +440,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng249S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883312), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883312), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -450,7 +450,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng250S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883334), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883334), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -460,7 +460,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng251S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883356), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883356), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -470,7 +470,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng252S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883378), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883378), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -480,7 +480,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng27() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883400), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883400), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -490,7 +490,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng27S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883418), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883418), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -500,7 +500,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng30() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883438), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883438), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -510,7 +510,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng30S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883456), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883456), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -520,7 +520,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng32() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883476), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883476), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -530,7 +530,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng32S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883494), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883494), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -540,7 +540,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng4() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883514), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883514), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -550,7 +550,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng40() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883530), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883530), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -560,7 +560,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng40S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883548), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883548), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -570,7 +570,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng44() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883568), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883568), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -580,7 +580,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng44S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883586), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883586), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -590,7 +590,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng46S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883606), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883606), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -600,7 +600,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng47S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883626), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883626), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -610,7 +610,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng48S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883646), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883646), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -620,7 +620,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng49S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883666), ahgw)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883666), LookupCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
