@@ -9,7 +9,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 기억() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(기억), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(기억), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -19,7 +19,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 기억하지않음() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(기억하지않음), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(기억하지않음), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -29,7 +29,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 무료전용프로그램() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(무료전용프로그램), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(무료전용프로그램), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -39,7 +39,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 전표입력02_입금_GRN() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금_GRN), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금_GRN), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -49,7 +49,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 전표입력02_입금() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(전표입력02_입금), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -59,7 +59,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 백업2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(백업2), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(백업2), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -69,7 +69,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property 복구() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(복구), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(복구), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -79,7 +79,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property rr() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(NameOf(rr), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(NameOf(rr), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -89,7 +89,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property MysqlInsert() As String
             Get
-                Return ResourceManager.GetString(NameOf(MysqlInsert), LookupCulture)
+                Return ResourceManager.GetString(NameOf(MysqlInsert), resourceCulture)
             End Get
         End Property
     End Module

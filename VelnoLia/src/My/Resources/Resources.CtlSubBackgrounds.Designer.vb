@@ -7,19 +7,12 @@ Namespace My.Resources
     
     Partial Friend Module Resources
         
-        ' LookupCulture is the culture of Resources.Designer.vb (resourceCulture), which Culture sets.
-        Private ReadOnly Property LookupCulture() As Global.System.Globalization.CultureInfo
-            Get
-                Return resourceCulture
-            End Get
-        End Property
-        
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877644), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877644), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -29,7 +22,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877674), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877674), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -39,7 +32,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877706), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877706), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -49,7 +42,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877738), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877738), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -59,7 +52,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877768), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877768), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -69,7 +62,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877800), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877800), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -79,7 +72,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlMainY_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877832), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877832), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -89,7 +82,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877862), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877862), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -99,7 +92,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877888), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877888), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -109,7 +102,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877920), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877920), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -119,7 +112,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877946), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877946), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -129,7 +122,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877974), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2877974), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -139,7 +132,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878002), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878002), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -149,7 +142,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878028), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878028), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -159,7 +152,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878056), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878056), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -169,7 +162,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSub_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878084), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878084), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -179,7 +172,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878110), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878110), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -189,7 +182,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878138), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878138), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -199,7 +192,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878172), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878172), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -209,7 +202,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878200), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878200), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -219,7 +212,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878230), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878230), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -229,7 +222,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878260), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878260), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -239,7 +232,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878288), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878288), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -249,7 +242,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878318), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878318), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -259,7 +252,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubB_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878348), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878348), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -269,7 +262,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878376), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878376), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -279,7 +272,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878404), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878404), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -289,7 +282,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878438), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878438), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -299,7 +292,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878466), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878466), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -309,7 +302,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878496), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878496), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -319,7 +312,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878526), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878526), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -329,7 +322,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878554), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878554), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -339,7 +332,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878584), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878584), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -349,7 +342,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878614), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878614), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -359,7 +352,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubG_TL() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878642), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878642), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -369,7 +362,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878672), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878672), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -379,7 +372,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878702), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878702), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -389,7 +382,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878738), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878738), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -399,7 +392,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878768), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878768), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -409,7 +402,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878800), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878800), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -419,7 +412,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878832), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878832), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -429,7 +422,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878862), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878862), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -439,7 +432,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878894), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878894), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -449,7 +442,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubGR_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878926), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878926), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -459,7 +452,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878956), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878956), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -469,7 +462,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878984), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2878984), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -479,7 +472,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879018), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879018), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -489,7 +482,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879046), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879046), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -499,7 +492,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879076), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879076), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -509,7 +502,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879106), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879106), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -519,7 +512,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879134), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879134), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -529,7 +522,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879164), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879164), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -539,7 +532,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubP_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879194), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879194), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -549,7 +542,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879222), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879222), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -559,7 +552,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879250), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879250), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -569,7 +562,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879284), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879284), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -579,7 +572,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879312), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879312), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -589,7 +582,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879342), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879342), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -599,7 +592,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879372), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879372), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -609,7 +602,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BG_CtlSubY_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879400), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2879400), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property

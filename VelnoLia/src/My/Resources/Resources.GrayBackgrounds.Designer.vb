@@ -7,7 +7,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_CtlSubY_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879430), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879430), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -17,7 +17,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_CtlSubY_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879460), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879460), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -27,7 +27,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_G_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879488), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879488), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -37,7 +37,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879510), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879510), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -47,7 +47,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879534), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879534), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -57,7 +57,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879558), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879558), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -67,7 +67,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879584), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879584), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -77,7 +77,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879610), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879610), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -87,7 +87,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879634), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879634), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -97,7 +97,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879660), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879660), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -107,7 +107,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayB_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879686), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879686), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -117,7 +117,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879710), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879710), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -127,7 +127,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879734), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879734), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -137,7 +137,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879758), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879758), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -147,7 +147,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879784), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879784), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -157,7 +157,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879810), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879810), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -167,7 +167,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879834), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879834), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -177,7 +177,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879860), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879860), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -187,7 +187,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayG_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879886), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879886), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -197,7 +197,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879910), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879910), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -207,7 +207,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879934), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879934), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -217,7 +217,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879958), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879958), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -227,7 +227,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879984), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2879984), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -237,7 +237,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880010), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880010), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -247,7 +247,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880034), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880034), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -257,7 +257,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880060), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880060), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -267,7 +267,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayP_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880086), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880086), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -277,7 +277,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880110), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880110), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -287,7 +287,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880134), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880134), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -297,7 +297,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880158), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880158), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -307,7 +307,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880184), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880184), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -317,7 +317,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880210), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880210), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -327,7 +327,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880234), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880234), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -337,7 +337,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880260), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880260), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -347,7 +347,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayW_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880286), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880286), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -357,7 +357,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880310), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880310), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -367,7 +367,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880334), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880334), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -377,7 +377,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880358), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880358), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -387,7 +387,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880384), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880384), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -397,7 +397,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880410), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880410), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -407,7 +407,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880434), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880434), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -417,7 +417,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880460), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880460), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -427,7 +427,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_GrayY_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880486), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880486), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -437,7 +437,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880510), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880510), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -447,7 +447,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_BodyDk() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880532), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880532), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -457,7 +457,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_BodyLite() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880564), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880564), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -467,7 +467,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_L1() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880600), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880600), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -477,7 +477,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_L2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880624), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880624), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -487,7 +487,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_Lb() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880648), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880648), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -497,7 +497,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bg_Main_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880672), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880672), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -507,7 +507,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bg_Main_R1() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880696), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880696), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -517,7 +517,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bg_Main_R2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880720), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880720), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -527,7 +527,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_Rb() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880744), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880744), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -537,7 +537,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_Rt() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880768), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880768), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -547,7 +547,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Bg_Main_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880792), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880792), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -557,7 +557,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_P_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880814), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880814), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -567,7 +567,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_W_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880836), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880836), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -577,7 +577,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BG_Y_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880858), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880858), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -587,7 +587,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGrayG_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880880), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880880), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -597,7 +597,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGrayW_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880902), LookupCulture)
+                Dim obj As Object = Global.VelnoLia.My.Resources.ResourceManager.GetObject(StringDecryptor.Decrypt(2880902), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property

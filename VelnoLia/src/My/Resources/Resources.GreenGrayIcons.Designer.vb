@@ -10,7 +10,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880924), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880924), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -20,7 +20,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880948), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880948), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -30,7 +30,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880972), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880972), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -40,7 +40,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880998), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2880998), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -50,7 +50,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881024), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881024), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -60,7 +60,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881048), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881048), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -70,7 +70,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881074), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881074), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -80,7 +80,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenG_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881100), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881100), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -90,7 +90,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenR_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881124), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881124), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -100,7 +100,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_B() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881150), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881150), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -110,7 +110,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_L() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881174), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881174), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -120,7 +120,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_LB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881198), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881198), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -130,7 +130,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_LT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881224), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881224), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -140,7 +140,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_R() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881250), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881250), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -150,7 +150,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_RB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881274), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881274), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -160,7 +160,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_RT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881300), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881300), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -170,7 +170,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgGreenW_T() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881326), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881326), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -180,7 +180,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property bgW_Body() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881350), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881350), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -190,7 +190,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BINOCULR() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881370), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881370), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -200,7 +200,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property blank300() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881390), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881390), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -210,7 +210,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BOOK01A() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881410), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881410), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -220,7 +220,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property BOOK04() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881428), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881428), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -230,7 +230,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property btclose() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881444), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881444), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -240,7 +240,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property cut() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881462), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881462), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -250,7 +250,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property delete16() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881472), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881472), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -260,7 +260,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property Delivery() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881492), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881492), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -270,7 +270,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property DISK04() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881512), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881512), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -280,7 +280,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property dr90_90test() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881528), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881528), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -290,7 +290,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property DrERP_JigGe_orange() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881554), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881554), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -300,7 +300,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property drmymenu() As String
             Get
-                Return ResourceManager.GetString(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881594), LookupCulture)
+                Return ResourceManager.GetString(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881594), resourceCulture)
             End Get
         End Property
 
@@ -309,7 +309,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property drmymenuLite() As String
             Get
-                Return ResourceManager.GetString(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881614), LookupCulture)
+                Return ResourceManager.GetString(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881614), resourceCulture)
             End Get
         End Property
 
@@ -318,7 +318,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property [edit]() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881642), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881642), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -328,7 +328,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property etc() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881654), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881654), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -338,7 +338,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property etc_hover() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881664), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881664), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -348,7 +348,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property EXPLORER() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881686), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881686), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -358,7 +358,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property FOLDER03() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881706), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881706), resourceCulture)
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
@@ -368,7 +368,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_a4() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881726), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881726), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -378,7 +378,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_from() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881740), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881740), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -388,7 +388,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_to() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881758), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881758), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -398,7 +398,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_to_noline_bw_15UpDownJPG() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881772), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881772), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -408,7 +408,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_to_noline_bw_15UpDownJPG_ext() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881830), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881830), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -418,7 +418,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_to_noline_bw_48JPG() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881896), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881896), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -428,7 +428,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_to_noline_bw_48JPG_ext() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881942), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881942), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -438,7 +438,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_to_noline_bw_halfJPG() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881996), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2881996), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -448,7 +448,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr_to_noline_bw_halfJPG_ext() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882046), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882046), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -458,7 +458,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882104), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882104), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -468,7 +468,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property gr2back() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882114), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882114), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -478,7 +478,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882132), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882132), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -488,7 +488,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayBody() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882146), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882146), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -498,7 +498,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayL() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882166), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882166), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -508,7 +508,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayLB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882180), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882180), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -518,7 +518,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayLT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882196), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882196), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -528,7 +528,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayR() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882212), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882212), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -538,7 +538,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayRB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882226), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882226), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -548,7 +548,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayRT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882242), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882242), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -558,7 +558,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property grayT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882258), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882258), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -568,7 +568,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property greenB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882272), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882272), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -578,7 +578,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property greenBody() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882288), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882288), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -588,7 +588,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property greenL() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882310), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882310), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -598,7 +598,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property greenLB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882326), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882326), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -608,7 +608,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property greenLT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882344), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882344), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -618,7 +618,7 @@ Namespace My.Resources
         '</summary>
         Friend ReadOnly Property greenR() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882362), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882362), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property

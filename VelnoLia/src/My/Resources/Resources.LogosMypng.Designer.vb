@@ -10,7 +10,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property greenRB() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882378), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882378), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -20,7 +20,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property greenRT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882396), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882396), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -30,7 +30,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property greenT() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882414), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882414), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -40,7 +40,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property help() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882430), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882430), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -50,7 +50,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property help_hover() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882442), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882442), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -60,7 +60,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property icon_new화살표_Yellow1우() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882466), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882466), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -70,7 +70,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property icon_new화살표_yellow1좌() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882510), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882510), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -80,7 +80,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property Ipgum() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882554), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882554), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -90,7 +90,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property Logo() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882568), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882568), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -100,7 +100,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logo_black2019() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882580), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882580), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -110,7 +110,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logo_blue2019() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882612), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882612), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -120,7 +120,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logo_white2019() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882642), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882642), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -130,7 +130,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logotop1() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882674), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882674), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -140,7 +140,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property logotop2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882694), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882694), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -150,7 +150,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property MAIL01B() As System.Drawing.Icon
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882714), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882714), resourceCulture)
                 Return CType(obj,System.Drawing.Icon)
             End Get
         End Property
@@ -160,7 +160,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property MDBnew복구() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882732), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882732), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -170,7 +170,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng_default() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882752), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882752), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -180,7 +180,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng_defaultS() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882782), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882782), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -190,7 +190,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng10() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882814), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882814), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -200,7 +200,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng107() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882832), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882832), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -210,7 +210,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng107S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882852), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882852), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -220,7 +220,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng10S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882874), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882874), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -230,7 +230,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng11() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882894), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882894), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -240,7 +240,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng111() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882912), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882912), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -250,7 +250,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng111S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882932), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882932), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -260,7 +260,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng112() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882954), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882954), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -270,7 +270,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng112S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882974), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882974), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -280,7 +280,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng11S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882996), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2882996), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -290,7 +290,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng12() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883016), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883016), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -300,7 +300,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng129() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883034), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883034), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -310,7 +310,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng129S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883054), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883054), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -320,7 +320,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng12S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883076), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883076), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -330,7 +330,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng13() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883096), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883096), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -340,7 +340,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng13S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883114), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883114), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -350,7 +350,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng14() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883134), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883134), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -360,7 +360,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng14S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883152), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883152), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -370,7 +370,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng175() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883172), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883172), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -380,7 +380,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng175S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883192), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883192), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -390,7 +390,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng176() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883214), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883214), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -400,7 +400,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng176S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883234), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883234), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -410,7 +410,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng18() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883256), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883256), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -420,7 +420,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng20() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883274), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883274), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -430,7 +430,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng20S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883292), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883292), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -440,7 +440,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng249S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883312), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883312), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -450,7 +450,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng250S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883334), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883334), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -460,7 +460,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng251S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883356), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883356), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -470,7 +470,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng252S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883378), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883378), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -480,7 +480,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng27() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883400), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883400), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -490,7 +490,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng27S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883418), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883418), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -500,7 +500,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng30() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883438), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883438), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -510,7 +510,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng30S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883456), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883456), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -520,7 +520,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng32() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883476), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883476), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -530,7 +530,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng32S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883494), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883494), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -540,7 +540,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng4() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883514), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883514), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -550,7 +550,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng40() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883530), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883530), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -560,7 +560,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng40S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883548), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883548), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -570,7 +570,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng44() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883568), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883568), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -580,7 +580,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng44S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883586), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883586), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -590,7 +590,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng46S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883606), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883606), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -600,7 +600,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng47S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883626), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883626), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -610,7 +610,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng48S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883646), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883646), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -620,7 +620,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property mypng49S() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883666), LookupCulture)
+                Dim obj As Object = ResourceManager.GetObject(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2883666), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
