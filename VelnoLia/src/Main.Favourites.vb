@@ -379,7 +379,7 @@ Partial Public Class Main
                 util.SIGN("X0안내@Z4U9즐겨찾기 삭제하였슴@P*#@I@A@T@@@H@", 3, child.Tag.ToString, False, False, True)
             End If
 
-            afmh(sender, e)
+            F현재창즐겨찾기아이콘표시(sender, e)
         Else
             util.SIGN("X0안내@Z4U9즐겨찾기할 화면이 없습니다@P*#@I@A@T@@@H@", 5, "현재창 즐겨찾기", False, False, True)
         End If

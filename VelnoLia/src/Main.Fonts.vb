@@ -14,7 +14,7 @@ Imports System.Drawing.Text
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Private Sub afkl()
+    Private Sub F즐겨찾기그리드준비()
         MainMenuStrip.Font = util.F폰트객체생성(0, util.cfgRead(xFN값, xFN값중, ""))
         fp즐겨찾기.SetCursor(CursorType.Button, System.Windows.Forms.Cursors.Arrow)
         fp즐겨찾기.ScrollBarTrackPolicy = ScrollBarTrackPolicy.Both

@@ -6,7 +6,7 @@ Partial Public Class Main
         ' The keys of the saved window layout (F폼조정Main, F환경저장) are texts no part holds: the hidden-string runtime's marker stands for them.
         str_FORMCFG = {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("str_FORMCFG")}
         InitializeComponent()
-        afkm()
+        F메뉴이름적용()
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -1037,7 +1037,7 @@ Partial Public Class Main
         AddHandler Me.KeyDown, AddressOf Main_KeyDown
         AddHandler Me.Resize, AddressOf Main_Resize
         AddHandler Me.MdiChildActivate, AddressOf F메인창조정
-        AddHandler Me.MdiChildActivate, AddressOf afmh
+        AddHandler Me.MdiChildActivate, AddressOf F현재창즐겨찾기아이콘표시
         AddHandler Me.FormClosing, AddressOf Main_FormClosing
         AddHandler Me.FormClosed, AddressOf Main_FormClosed
     End Sub

@@ -67,7 +67,7 @@ Partial Public Class Main
         Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>
-    ''' sender is typed as Object, so Text is resolved late-bound at run time. The Text that afkm
+    ''' sender is typed as Object, so Text is resolved late-bound at run time. The Text that F메뉴이름적용
     ''' sets from the Initial lists is the command that MainMenuExcuter looks up.
     ''' </summary>
     Private Sub Menu판매4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu판매4.Click, Menu판매8.Click, Menu판매10.Click

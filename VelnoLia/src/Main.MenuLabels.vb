@@ -30,7 +30,7 @@ Partial Public Class Main
     ''' The order of the groups here fixes each entry's index in both arrays, and the window menu
     ''' group is relabelled without being listed.
     ''' </summary>
-    Private Sub afkm()
+    Private Sub F메뉴이름적용()
         ' When the top-menu pack is nonempty, indexes 0 through 7 are read, so it must then hold
         ' at least eight captions; an empty pack leaves the existing captions in place.
         If config.MainMenuTop언어팩.Length > 0 Then

@@ -352,7 +352,7 @@ Partial Public Class Main
     ''' Shows whether the active child is already in the favourites grid. The child's Tag is looked
     ''' up in column 0 of the logo form's grid, and the result picks the icon and tooltip.
     ''' </summary>
-    Private Sub afmh(sender As Object, e As EventArgs)
+    Private Sub F현재창즐겨찾기아이콘표시(sender As Object, e As EventArgs)
         '창클릭에따라서 아이콘(등록,등록취소)이미지
         If f현재창즐겨찾기 = False Then Exit Sub
 

@@ -439,12 +439,12 @@ Partial Public Class MainMdi
 
             ' Click and the mouse handlers are attached once here; later layout passes only
             ' reposition buttons.
-            AddHandler p즐겨찾기메뉴버튼(i).Click, AddressOf afxs
+            AddHandler p즐겨찾기메뉴버튼(i).Click, AddressOf F즐겨찾기아이콘_Click
 
             '--[마우스 이벤트 구독 추가]
             AddHandler p즐겨찾기메뉴버튼(i).MouseDown, AddressOf Me_즐겨찾기_mousedown_fontup
-            AddHandler p즐겨찾기메뉴버튼(i).MouseMove, AddressOf afxu
-            AddHandler p즐겨찾기메뉴버튼(i).MouseUp, AddressOf afxv
+            AddHandler p즐겨찾기메뉴버튼(i).MouseMove, AddressOf F즐겨찾기아이콘_MouseMove
+            AddHandler p즐겨찾기메뉴버튼(i).MouseUp, AddressOf F즐겨찾기아이콘_MouseUp
 
         Next
 

@@ -1,24 +1,24 @@
 Partial Class MainMdi
     ''' <summary>
-    ''' Mouse-down on a favourite icon: remembers the grab point (afto, aftp) and the icon's tag
-    ''' (aftq, and aftt for the rename/delete commands); a left press arms the drag (aftj) that
-    ''' afxu starts on the next movement and afxv ends.
+    ''' Mouse-down on a favourite icon: remembers the grab point (n잡기위치X, n잡기위치Y) and the icon's tag
+    ''' (n끄는아이콘태그, and aftt for the rename/delete commands); a left press arms the drag (aftj) that
+    ''' F즐겨찾기아이콘_MouseMove starts on the next movement and F즐겨찾기아이콘_MouseUp ends.
     ''' </summary>
     Private Sub Me_즐겨찾기_mousedown_fontup(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        afto = e.X
-        aftp = e.Y
-        aftq = CInt(DirectCast(sender, System.Windows.Forms.Button).Tag)
-        aftt = aftq
+        n잡기위치X = e.X
+        n잡기위치Y = e.Y
+        n끄는아이콘태그 = CInt(DirectCast(sender, System.Windows.Forms.Button).Tag)
+        aftt = n끄는아이콘태그
         aftj = (e.Button = System.Windows.Forms.MouseButtons.Left) AndAlso ctm즐겨찾기이동잠금.Checked = False
     End Sub
 
     ''' <summary>Lays the icon titles out again under the current title settings.</summary>
-    Private Sub afxm()
+    Private Sub F즐겨찾기제목배치()
         F즐겨찾기제목색상표시()
     End Sub
 
     ''' <summary>Applies the menu style just stored under FORM to the main window.</summary>
-    Private Sub afux()
+    Private Sub F메뉴스타일적용()
         OnOff컨트롤()
     End Sub
 

@@ -28,7 +28,7 @@ Partial Public Class MainMdi
     ''' the live icons only when one of two numeric settings reads 1 or 3; otherwise only the
     ''' setting is written.
     ''' </summary>
-    Private Sub afxp(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘폰트흰색바탕.Click
+    Private Sub ctm즐겨찾기아이콘폰트흰색바탕_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘폰트흰색바탕.Click
 
 
         If Not DrCode(14424) Then Exit Sub
@@ -53,7 +53,7 @@ Partial Public Class MainMdi
             cfg(설정키, name)
 
             If cfg숫자(DrCode(2749476), DrCode(2749498), "") = 1 Or cfg숫자(DrCode(2749504), DrCode(2749526), "") = 3 Then
-                afxq(dg.p폰트, dg.p색상)
+                F즐겨찾기아이콘폰트색상적용(dg.p폰트, dg.p색상)
             End If
 
         End If
@@ -64,7 +64,7 @@ Partial Public Class MainMdi
     ''' Builds one Font from the font text through F폰트객체생성 and a Color from HTML notation, then
     ''' gives that same Font object and colour to every favourite icon button in p즐겨찾기메뉴버튼.
     ''' </summary>
-    Private Sub afxq(ByVal a As String, ByVal b As String)
+    Private Sub F즐겨찾기아이콘폰트색상적용(ByVal a As String, ByVal b As String)
         Dim i As Integer
         Dim 폰트 As Font
         Dim 색상 As Color
@@ -95,12 +95,12 @@ Partial Public Class MainMdi
 
 
     ''' <summary>
-    ''' Flips the check first so that afxm lays the icons out under the new state.
+    ''' Flips the check first so that F즐겨찾기제목배치 lays the icons out under the new state.
     ''' </summary>
-    Private Sub afxr(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘제목바탕색불투명.Click
+    Private Sub ctm즐겨찾기아이콘제목바탕색불투명_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘제목바탕색불투명.Click
         ctm즐겨찾기아이콘제목바탕색불투명.Checked = Not ctm즐겨찾기아이콘제목바탕색불투명.Checked
 
-        afxm()
+        F즐겨찾기제목배치()
     End Sub
     Private aftk As Boolean
 
@@ -109,7 +109,7 @@ Partial Public Class MainMdi
     ''' the weather and exchange form; any other number indexes al전체메뉴 and is run through
     ''' menuGO.MainMenuExcuter.
     ''' </summary>
-    Private Sub afxs(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub F즐겨찾기아이콘_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
         If DrCode(14428) Then Exit Sub
 
 
@@ -146,7 +146,7 @@ Partial Public Class MainMdi
     End Sub
     ''' <summary>
     ''' Icon buttons whose Tag holds the menu number; index i matches entry i of aftm in the hit
-    ''' test in afxu.
+    ''' test in F즐겨찾기아이콘_MouseMove.
     ''' </summary>
     Private aftl() As System.Windows.Forms.Button
 
@@ -160,11 +160,11 @@ Partial Public Class MainMdi
 
 
     ''' <summary>
-    ''' Drag handler that moves the sender so the grab point (afto, aftp) stays under the cursor. It
+    ''' Drag handler that moves the sender so the grab point (n잡기위치X, n잡기위치Y) stays under the cursor. It
     ''' then looks for the first other icon under the pointer, shades it LightGray, and records its
     ''' tag in afts as the drop target.
     ''' </summary>
-    Private Sub afxu(ByVal a As System.Object, ByVal b As System.Windows.Forms.MouseEventArgs) '최대창 아이콘 이동
+    Private Sub F즐겨찾기아이콘_MouseMove(ByVal a As System.Object, ByVal b As System.Windows.Forms.MouseEventArgs) '최대창 아이콘 이동
         Dim i As Integer
 
         Dim Point_Mouse, 전점2, FormP As Point
@@ -183,7 +183,7 @@ Partial Public Class MainMdi
 
 
         If aftn = True Then
-            a.Location = New Point((a.Location.X + b.X) - afto, (a.Location.Y + b.Y) - aftp)
+            a.Location = New Point((a.Location.X + b.X) - n잡기위치X, (a.Location.Y + b.Y) - n잡기위치Y)
 
             Me.Refresh()
 
@@ -194,14 +194,14 @@ Partial Public Class MainMdi
             If pn내비.Visible = True Then panelWidth = pn내비.Width + Splitter1.Width
 
 
-            ' With the nav panel 200 wide, the splitter 3 wide, pointer X 500, b.X 10 and afto 10,
+            ' With the nav panel 200 wide, the splitter 3 wide, pointer X 500, b.X 10 and n잡기위치X 10,
             ' FormP.X = 500+10-10-203 = 297, which is in the icons' own coordinates.
-            FormP = New Point(Point_Mouse.X + b.X - afto - panelWidth, Point_Mouse.Y + b.Y - aftp)
+            FormP = New Point(Point_Mouse.X + b.X - n잡기위치X - panelWidth, Point_Mouse.Y + b.Y - n잡기위치Y)
 
             전점2 = New Point(a.Left, a.Top)
 
 
-            ' -1 means no target was found; afxv then moves the dragged entry to the end.
+            ' -1 means no target was found; F즐겨찾기아이콘_MouseUp then moves the dragged entry to the end.
             afts = -1
 
 
@@ -211,8 +211,8 @@ Partial Public Class MainMdi
 
 
             For i = 0 To al즐겨찾기아이콘쪽번호.Count - 1
-                ' Skips the dragged icon itself, whose tag is aftq.
-                If aftq <> p즐겨찾기메뉴버튼(i).Tag Then
+                ' Skips the dragged icon itself, whose tag is n끄는아이콘태그.
+                If n끄는아이콘태그 <> p즐겨찾기메뉴버튼(i).Tag Then
                     If p즐겨찾기메뉴버튼(i).Bounds.Contains(FormP) Then
 
                         '아이콘 영역표시
@@ -236,7 +236,7 @@ Partial Public Class MainMdi
     ''' hit. It then rebuilds the icons from x즐겨찾기목록, saves them, and rearranges them; that last part
     ''' runs even when nothing moved.
     ''' </summary>
-    Private Sub afxv(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub F즐겨찾기아이콘_MouseUp(ByVal a As System.Object, ByVal b As System.EventArgs)
         Dim i As Integer
 
 
@@ -260,10 +260,10 @@ Partial Public Class MainMdi
             현재10 = x즐겨찾기목록
 
             문자10 = drSTR(afts, 3)
-            문자3 = drSTR(aftq, 3)
+            문자3 = drSTR(n끄는아이콘태그, 3)
 
 
-            ' afts is also -1 when the target is the icon tagged -1 (the weather button in afxs),
+            ' afts is also -1 when the target is the icon tagged -1 (the weather button in F즐겨찾기아이콘_Click),
             ' so dropping there appends as well.
             If afts = -1 Then
 
@@ -305,18 +305,18 @@ Partial Public Class MainMdi
 
     End Sub
     ''' <summary>
-    ''' afto and aftp are the grab offset inside the dragged button; aftq is the dragged button's
+    ''' n잡기위치X and n잡기위치Y are the grab offset inside the dragged button; n끄는아이콘태그 is the dragged button's
     ''' tag.
     ''' </summary>
-    Private afto, aftp, aftq As Integer
+    Private n잡기위치X, n잡기위치Y, n끄는아이콘태그 As Integer
 
     Private Sub afxw(ByVal a As System.Object, ByVal b As System.EventArgs)
         ' Layout is redone only once afud is set.
-        If afud Then afxm()
+        If afud Then F즐겨찾기제목배치()
     End Sub
 
-    Private Sub afxx(ByVal a As System.Object, ByVal b As System.Windows.Forms.SplitterEventArgs) Handles Splitter1.SplitterMoved
-        If afud Then afxm()
+    Private Sub Splitter1_SplitterMoved(ByVal a As System.Object, ByVal b As System.Windows.Forms.SplitterEventArgs) Handles Splitter1.SplitterMoved
+        If afud Then F즐겨찾기제목배치()
     End Sub
 
 
@@ -329,7 +329,7 @@ Partial Public Class MainMdi
 
 
 
-    Private Sub afxy(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘1개삭제.Click
+    Private Sub ctm즐겨찾기아이콘1개삭제_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘1개삭제.Click
         Dim 즐겨찾기 As String
 
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
@@ -344,7 +344,7 @@ Partial Public Class MainMdi
         save_cfg즐겨찾기()
         F즐겨찾기_아이콘재배열()
 
-        afxm()
+        F즐겨찾기제목배치()
 
     End Sub
 
@@ -353,7 +353,7 @@ Partial Public Class MainMdi
     ''' the whole name setting: every name in al전체메뉴 order, each followed by a DrCode suffix, with
     ''' only entry aftt replaced.
     ''' </summary>
-    Private Sub afxz(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘이름변경.Click
+    Private Sub ctm즐겨찾기아이콘이름변경_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘이름변경.Click
         If Not DrCode(14444) Then Exit Sub
 
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
@@ -386,7 +386,7 @@ Partial Public Class MainMdi
 
         F즐겨찾기_아이콘재배열()
 
-        afxm()
+        F즐겨찾기제목배치()
 
     End Sub
     ''' <summary>
@@ -399,7 +399,7 @@ Partial Public Class MainMdi
     ''' Toggles drag-to-move mode and shows or hides the finish button with it. Nothing happens
     ''' before icons exist.
     ''' </summary>
-    Private Sub afya(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기메뉴이동드래그.Click
+    Private Sub ctm즐겨찾기메뉴이동드래그_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기메뉴이동드래그.Click
 
         If p즐겨찾기메뉴버튼(0) Is Nothing = True Then Exit Sub
 
@@ -414,7 +414,7 @@ Partial Public Class MainMdi
 
     End Sub
 
-    Private Sub afyb(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt즐겨찾기이동끝.Click
+    Private Sub bt즐겨찾기이동끝_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt즐겨찾기이동끝.Click
         ctm즐겨찾기메뉴이동드래그.Checked = False
         bt즐겨찾기이동끝.Visible = False
     End Sub
@@ -437,7 +437,7 @@ Partial Public Class MainMdi
 
         cfg("FORM", 0) '표준메뉴 mdi
 
-        afux()
+        F메뉴스타일적용()
 
         F메뉴스타일_표준()
 
@@ -478,7 +478,7 @@ Partial Public Class MainMdi
         cfg("FORM", 1) '표준메뉴 넓은독립창
 
 
-        afux()
+        F메뉴스타일적용()
 
         F메뉴스타일_표준()
 
@@ -516,7 +516,7 @@ Partial Public Class MainMdi
         cfg("FORM", 2) '간편메뉴
 
 
-        afux()
+        F메뉴스타일적용()
 
 
         F메뉴스타일_간편()
@@ -677,36 +677,36 @@ Partial Public Class MainMdi
     ''' Each of these toggles only flips its own check; OnOff컨트롤 then applies all the display
     ''' options together.
     ''' </summary>
-    Private Sub afyc(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm메인메뉴간단표시.Click
+    Private Sub ctm메인메뉴간단표시_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm메인메뉴간단표시.Click
         ctm메인메뉴간단표시.Checked = Not ctm메인메뉴간단표시.Checked
 
         OnOff컨트롤()
     End Sub
 
-    Private Sub afyd(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm메인화면항상보이기.Click
+    Private Sub ctm메인화면항상보이기_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm메인화면항상보이기.Click
         ctm메인화면항상보이기.Checked = Not ctm메인화면항상보이기.Checked
 
         OnOff컨트롤()
     End Sub
 
-    Private Sub afye(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm메인화면최대최소화방지.Click
+    Private Sub ctm메인화면최대최소화방지_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm메인화면최대최소화방지.Click
         ctm메인화면최대최소화방지.Checked = Not ctm메인화면최대최소화방지.Checked
 
         OnOff컨트롤()
     End Sub
 
-    Private Sub afyf(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm아이콘메뉴필수항목만.Click
+    Private Sub ctm아이콘메뉴필수항목만_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm아이콘메뉴필수항목만.Click
         ctm아이콘메뉴필수항목만.Checked = Not ctm아이콘메뉴필수항목만.Checked
 
         OnOff컨트롤()
     End Sub
 
-    Private Sub afyg(ByVal a As System.Object, ByVal b As System.EventArgs) Handles pn즐겨찾기하단광고.Click
+    Private Sub pn즐겨찾기하단광고_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles pn즐겨찾기하단광고.Click
 
         System.Diagnostics.Process.Start(DrCode(2750376), DrCode(2750404))
     End Sub
 
-    Private Sub afyh(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기이동잠금.Click
+    Private Sub ctm즐겨찾기이동잠금_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기이동잠금.Click
         ctm즐겨찾기이동잠금.Checked = Not ctm즐겨찾기이동잠금.Checked
 
         OnOff컨트롤()
@@ -717,7 +717,7 @@ Partial Public Class MainMdi
     ''' Shared handler for the four background items; the clicked item's Tag is stored as the colour
     ''' number.
     ''' </summary>
-    Private Sub afyi(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm바탕색변경0.Click, _
+    Private Sub ctm바탕색변경_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm바탕색변경0.Click, _
 ctm바탕색변경1.Click, ctm바탕색변경2.Click, ctm바탕색변경3.Click
 
 

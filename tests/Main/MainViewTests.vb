@@ -34,7 +34,7 @@ Public Class MainViewTests
     ''' <summary>
     ''' MainMdi's favourite icons: the favourites given as their setting holds them (three-digit menu numbers, which
     ''' F즐겨찾기생성 puts in the list) and shown as icons through the "show icons" menu item; releasing the mouse on a
-    ''' favourite's icon with no other icon under it (afxv) lays the same favourites out again as new icons.
+    ''' favourite's icon with no other icon under it (F즐겨찾기아이콘_MouseUp) lays the same favourites out again as new icons.
     ''' </summary>
     <Fact>
     Public Sub 즐겨찾기_아이콘에서_마우스를_놓으면_즐겨찾기를_아이콘으로_다시_놓는다()
