@@ -12,14 +12,14 @@ Partial Public Class J_CustTeltaDex
 
     ''' <summary>
     ''' Holds the chosen partner's three values (code, name and third field) from the lookup dialog;
-    ''' aaim writes indexes 0 to 2 without allocating, so the array must already have at least three
+    ''' F거래처찾기_Click writes indexes 0 to 2 without allocating, so the array must already have at least three
     ''' elements.
     ''' </summary>
     Private aaep() As String
 
     ''' <summary>
     ''' aaeu and aaev are overwritten for every row in aail with that row's 구분 and 상대출금구분, so after
-    ''' a load they hold the last row's values; aaex is set by aaim once a partner is chosen.
+    ''' a load they hold the last row's values; aaex is set by F거래처찾기_Click once a partner is chosen.
     ''' </summary>
     Private aaeu, aaev, aaex As String
 
@@ -37,10 +37,10 @@ Partial Public Class J_CustTeltaDex
         str끝 = J_DTOC(dt2.Value, True, 0)
 
         ' The combo's placeholder text means no bank was chosen, so the load stops before any
-        ' query and still runs the same aaga(False) ending as a normal finish.
+        ' query and still runs the same F작업중표시(False) ending as a normal finish.
         If cb은행명.Text = "은행선택" Then
             MsgBox("은행선택 됐나 확인하세요!", MsgBoxStyle.OkOnly)
-            aaga(False)
+            F작업중표시(False)
             Exit Sub
         End If
         Dim i As Integer
@@ -221,8 +221,8 @@ Partial Public Class J_CustTeltaDex
                     aaeu = NullToStr(.Item("구분"))
                     aaev = NullToStr(.Item("상대출금구분"))
 
-                    ' aaia receives the sheet, the row index and this row's 구분.
-                    aaia(fpS, j, aaeu)
+                    ' F행채우기 receives the sheet, the row index and this row's 구분.
+                    F행채우기(fpS, j, aaeu)
 
                     fpS.Cells(j, aaef.pos("상대출금구분", True, True)).Text = aaev
 
@@ -264,13 +264,13 @@ Partial Public Class J_CustTeltaDex
         aagl(Dt)
 
         conn.Close()
-        aaiw()
+        F그리드색상복구()
 
-        aaga(False)
+        F작업중표시(False)
     End Sub
 
 
-    Private Sub aaim(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처.Click
+    Private Sub F거래처찾기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처.Click
         aadj = Now
         ' The lookup opens already seeded with the text currently in the partner box.
         Dim sp거래처 As New XBROW("거래처", False, tb거래처.Text, "")

@@ -232,7 +232,7 @@ Partial Public Class J_CustTeltaDex
     Private Sub tb검색_KeyUp(sender As Object, e As KeyEventArgs) Handles tb검색.KeyUp
         If e.KeyCode = Keys.Enter Then
             e.Handled = True '해야지만 한번만 엔터가 작동함
-            aaid(sender, e)
+            btDB검색_Click(sender, e)
         End If
     End Sub
 

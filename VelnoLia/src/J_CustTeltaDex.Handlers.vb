@@ -358,7 +358,7 @@ Partial Public Class J_CustTeltaDex
 
     Private Sub 매출일괄버튼_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         xStartTime = Now
-        aajg(sender, e)
+        btn매출일괄_Click(sender, e)
     End Sub
     Private Sub ToolStripMenuItem9_Click(sender As System.Object, e As System.EventArgs)
         tb검색.Text = ""

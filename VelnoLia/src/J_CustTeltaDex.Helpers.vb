@@ -6,7 +6,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     ' Methods the class calls that no piece held any more, written from their callers.
 
     ''' <summary>Busy state of a load: wait cursor and a locked grid while True.</summary>
-    Private Sub aaga(ByVal isBusy As Boolean)
+    Private Sub F작업중표시(ByVal isBusy As Boolean)
         Me.Cursor = If(isBusy, Cursors.WaitCursor, Cursors.Default)
         fp.Enabled = Not isBusy
     End Sub
@@ -18,7 +18,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>Run after the bank load closes its connection: the grid gets its colours back.</summary>
-    Private Sub aaiw()
+    Private Sub F그리드색상복구()
         fp색상(False)
     End Sub
 
@@ -32,11 +32,11 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     End Sub
 
     Private Sub 자료조회()
-        aaid(Me, EventArgs.Empty)
+        btDB검색_Click(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>MenuItem가수금: loads the suspense-receipt grid on a connection of its own.</summary>
-    Private Sub aajc(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub F가수금조회(ByVal sender As Object, ByVal e As EventArgs)
         Using conn As New OleDbConnection(config.ConnStr)
             conn.Open()
             fp가수금_S(conn)
@@ -44,7 +44,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>Posts one checked row of a group under the group's number, as the single-row path does.</summary>
-    Private Sub aajh(ByVal i As Integer, ByVal 그룹번호 As Integer, ByVal 연결객체 As OleDbConnection, ByVal cmd As OleDbCommand)
+    Private Sub F그룹행전표저장(ByVal i As Integer, ByVal 그룹번호 As Integer, ByVal 연결객체 As OleDbConnection, ByVal cmd As OleDbCommand)
         경비전표저장(CStr(i), 그룹번호, 연결객체, cmd)
     End Sub
 
@@ -95,7 +95,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>Runs the saved-account query s0 (search text v) the way the search button does.</summary>
-    Private Sub aaif(ByVal s0 As String, ByVal v As String)
+    Private Sub F저장계좌조회(ByVal s0 As String, ByVal v As String)
         Using conn As New OleDbConnection(config.ConnStr)
             conn.Open()
             Dim dt As New DataTable

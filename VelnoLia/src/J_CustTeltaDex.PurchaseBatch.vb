@@ -39,7 +39,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     ''' trace string. On the last row it opens the slip. nCnt is the batch document number, and sRow
     ''' is the grid row index as text.
     ''' </summary>
-    Private Sub aajj(ByVal sRow As String, ByVal nCnt As Integer, _
+    Private Sub F매입일괄행처리(ByVal sRow As String, ByVal nCnt As Integer, _
                            ByVal dbcon As OleDbConnection, ByVal db_cmd As OleDbCommand)
         Dim sql As String
 
@@ -237,7 +237,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
                 fpS.Cells(CInt(sRow), m_FPUtil.pos("전송")).ForeColor = System.Drawing.SystemColors.ControlText
 
                 r_code = CStr(dr("pbjno"))
-                aaia(fpS, CInt(sRow), r_code)
+                F행채우기(fpS, CInt(sRow), r_code)
 
             dr = Nothing
         End If
@@ -259,8 +259,8 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' This runs in two passes over the grid. The first pass checks every ticked row and counts
     ''' them. The second pass fetches one new document number and hands each ticked row, in grid
-    ''' order, to aajj with that number and the shared connection and command. Afterwards all ticks
-    ''' are cleared and aaje runs.
+    ''' order, to F매입일괄행처리 with that number and the shared connection and command. Afterwards all ticks
+    ''' are cleared and F입력란초기화 runs.
     ''' </summary>
     Private Sub btn매입일괄_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn매입일괄.Click
         Dim selCnt As Integer
@@ -373,7 +373,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
                 End If
                 ' m_RowSeq gives each ticked row its 1-based position within the batch.
                 m_RowSeq = m_RowSeq + 1
-                aajj(CStr(l), newNo, dbcon, dbcmd)
+                F매입일괄행처리(CStr(l), newNo, dbcon, dbcmd)
             End If
         Next
 
@@ -387,7 +387,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
             fpS.Cells(m, m_FPUtil.pos("")).Value = False
         Next
 
-        aaje()
+        F입력란초기화()
     End Sub
 #End Region
 

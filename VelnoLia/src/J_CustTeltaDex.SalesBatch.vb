@@ -93,7 +93,7 @@ Partial Public Class J_CustTeltaDex
                 aaeu = NullToStr(dr(drno("2222390")))
                 aaev = NullToStr(dr(drno("2222404")))
                 fp가수금S.Cells(i, aaef.pos(drno("2222418"), True, True)).Text = aaev     '적요
-                aaia(fp가수금S, i, aaeu)
+                F행채우기(fp가수금S, i, aaeu)
                 dr = Nothing
             Next
             lb가수금_가지급금.Text = drno("2222426") & TRA(un16, drno("2222438"), drno("2222472"), -1, -1).Trim _
@@ -106,7 +106,7 @@ Partial Public Class J_CustTeltaDex
     End Sub
 
 
-    Private Sub aaje()
+    Private Sub F입력란초기화()
         If drControl(12188) Then
             If Convert.ToInt32(aaee(0)) = 0 Then tb거래처.Text = "" : lb거래처코드.Text = ""
             If Convert.ToInt32(aaee(1)) = 0 Then tb품명.Text = "" : lb품목코드.Text = "" : tb규격.Text = ""
@@ -120,11 +120,11 @@ Partial Public Class J_CustTeltaDex
     End Sub
 
 
-    Private Sub aajf(a As Object, b As System.EventArgs) Handles MenuItem가수금.Click
-        aajc(a, b)
+    Private Sub MenuItem가수금_Click(a As Object, b As System.EventArgs) Handles MenuItem가수금.Click
+        F가수금조회(a, b)
     End Sub
 
-    Private Sub aajg(a As Object, b As System.EventArgs) Handles btn매출일괄.Click
+    Private Sub btn매출일괄_Click(a As Object, b As System.EventArgs) Handles btn매출일괄.Click
         Dim i As Integer, 실행여부 As Boolean, cnt As Integer, ChkCnt As Integer, Cust_List As String
         Dim 연결객체 As System.Data.OleDb.OleDbConnection, ttt As Boolean
         Dim 그룹번호 As Integer
@@ -177,7 +177,7 @@ Partial Public Class J_CustTeltaDex
                         aafl = True
                     End If
                     aafr += 1
-                    aajh(i, 그룹번호, 연결객체, aaco)
+                    F그룹행전표저장(i, 그룹번호, 연결객체, aaco)
                 End If
             Next
             Finally
@@ -187,7 +187,7 @@ Partial Public Class J_CustTeltaDex
             For i = 0 To fpS.RowCount - 1
                 fpS.Cells(i, aaef.pos("", True, True)).Value = False
             Next
-            aaje()
+            F입력란초기화()
         End If
     End Sub
 End Class

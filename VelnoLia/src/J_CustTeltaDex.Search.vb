@@ -23,23 +23,23 @@ Partial Public Class J_CustTeltaDex
     ''' Replaces the search text with the clipboard text and then runs the same database search as
     ''' the search button.
     ''' </summary>
-    Private Sub aahw(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F붙여넣기검색(ByVal sender As Object, ByVal e As System.EventArgs)
         tb검색.Text = System.Windows.Forms.Clipboard.GetText()
-        Call aaid(sender, e)
+        Call btDB검색_Click(sender, e)
     End Sub
     ''' <summary>
     ''' Any edit to the search box stamps aadj with the current time.
     ''' </summary>
-    Private Sub aahx(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb검색.TextChanged
+    Private Sub tb검색_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb검색.TextChanged
         aadj = Now
     End Sub
-    Private Sub aahy(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.MouseHover, gb출력기간.MouseHover, gb매출전표작성.MouseHover
+    Private Sub fp_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.MouseHover, gb출력기간.MouseHover, gb매출전표작성.MouseHover
 
     End Sub
     ''' <summary>
     ''' Mouse movement over the grid or either group box also stamps aadj with the current time.
     ''' </summary>
-    Private Sub aahz(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fp.MouseMove, gb출력기간.MouseMove, gb매출전표작성.MouseMove
+    Private Sub fp_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fp.MouseMove, gb출력기간.MouseMove, gb매출전표작성.MouseMove
         aadj = Now
 
     End Sub
@@ -47,7 +47,7 @@ Partial Public Class J_CustTeltaDex
     ''' Fills one row of the sheet from a line of fields separated by Chr(203), then colours the row
     ''' by its transaction type; it does nothing unless the check with 12116 returns true.
     ''' </summary>
-    Private Sub aaia(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal row As Int32, ByVal line As String)
+    Private Sub F행채우기(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal row As Int32, ByVal line As String)
 
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(12116) Then Exit Sub
         ' Parts 0 to 4, 6 and 7 are written to their columns; part 5 is never placed.
@@ -90,7 +90,7 @@ Partial Public Class J_CustTeltaDex
     ''' Copies the new width of the first changed column in fpS to the same column in fp가수금S, so
     ''' both grids must share one column layout.
     ''' </summary>
-    Private Sub aaib(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles fp.ColumnWidthChanged
+    Private Sub fp_ColumnWidthChanged(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles fp.ColumnWidthChanged
 
         Dim nCol As Integer = CInt(e.ColumnList(0).FirstColumn)
         fp가수금S.Columns(nCol).Width = fpS.Columns(nCol).Width
@@ -103,7 +103,7 @@ Partial Public Class J_CustTeltaDex
     ''' Double-clicking a row in fp가수금 jumps fpS to the first row whose name exactly equals that
     ''' row's name; with no match, nothing changes.
     ''' </summary>
-    Private Sub aaic(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp가수금.CellDoubleClick
+    Private Sub fp가수금_CellDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp가수금.CellDoubleClick
 
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(12120) Then
             Exit Sub
@@ -124,9 +124,9 @@ Partial Public Class J_CustTeltaDex
 
     ''' <summary>
     ''' Builds the query on 저장된계좌 from the search text, deposit or withdrawal choice, date range and
-    ''' aafg, then hands it with the search text to aaif.
+    ''' aafg, then hands it with the search text to F저장계좌조회.
     ''' </summary>
-    Private Sub aaid(ByVal sender As Object, ByVal e As System.EventArgs) Handles btDB검색.Click
+    Private Sub btDB검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btDB검색.Click
 
 
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(12124) Then
@@ -171,7 +171,7 @@ Partial Public Class J_CustTeltaDex
                 sq = q2 & " AND 일자 >= '" & d1 & "'   AND 일자 <= '" & d2 & "' AND (은행명 LIKE '%" & fq & "%' OR (일자 <= '" & d2 & "' AND  성명  LIKE '%" & fq & "%'))"
             End If
             Dim s0 As String = "SELECT * FROM  저장된계좌 WHERE  " & aaez & "=" & aacs & " " & sq & " "
-            Call aaif(s0, v)
+            Call F저장계좌조회(s0, v)
 
         End If
 
@@ -179,13 +179,13 @@ Partial Public Class J_CustTeltaDex
 
     End Sub
     ''' <summary>
-    ''' Calls aaga(True), resets the deposit or withdrawal filter to its first entry, and only then
+    ''' Calls F작업중표시(True), resets the deposit or withdrawal filter to its first entry, and only then
     ''' calls aail, so aail runs with that filter at index 0.
     ''' </summary>
-    Private Sub aaie(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
+    Private Sub bt저장된계좌조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
 
 
-        Call aaga(True)
+        Call F작업중표시(True)
 
         cb입출금.SelectedIndex = 0
         Call aail()
