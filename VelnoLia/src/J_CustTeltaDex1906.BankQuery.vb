@@ -7,7 +7,7 @@ Imports dznet
 Partial Public Class J_CustTeltaDex1906
     Inherits System.Windows.Forms.Form
 
-    Private Sub aatx()
+    Private Sub F계좌내역조회()
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(12312) Then
             Dim sDate1 As String = J_config.J_DTOC(dt1.Value, True, 0)
             Dim sDate2 As String = J_config.J_DTOC(dt2.Value, True, 0)
@@ -157,7 +157,7 @@ Partial Public Class J_CustTeltaDex1906
                         aaps = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251296)))
                         aapt = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251310)))
 
-                        Call aatn(fpS, i, aaps)
+                        Call F행채우기(fpS, i, aaps)
 
                         Dim wSplit() As String = util.drSPLIT(aaps, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251324), 12, 1000)
 
@@ -228,7 +228,7 @@ Partial Public Class J_CustTeltaDex1906
                             Dim w_CODE As String = CStr(dbCmd.ExecuteScalar())
 
                             aaps = w_CODE
-                            Call aatn(fpS, i, aaps)
+                            Call F행채우기(fpS, i, aaps)
                             Finally
                                 w_CON.Close()
                             End Try

@@ -4,10 +4,10 @@ Partial Public Class J_CustTeltaDex1906
 
     ''' <summary>
     ''' Saves erpCode on the customer's ALDAVEL_CUST1 row, then, if the twelfth field of the
-    ''' "||"-joined custKey is blank, queries a single ledger value and passes it to aatn to refresh
+    ''' "||"-joined custKey is blank, queries a single ledger value and passes it to F행채우기 to refresh
     ''' the row.
     ''' </summary>
-    Private Sub aavm(ByVal rowIndex As Integer,
+    Private Sub F거래처ERP코드저장(ByVal rowIndex As Integer,
            ByVal erpCode As Integer,
            ByVal custKey As String)
         ' Nothing is saved or looked up unless 변경 is True.
@@ -126,12 +126,12 @@ Partial Public Class J_CustTeltaDex1906
 
                 gureCmd.CommandText = sql
                 ' NVL makes a null STR come back as '@'. If no row matches, ExecuteScalar gives
-                ' Nothing, and that is passed on to aatn as it is.
+                ' Nothing, and that is passed on to F행채우기 as it is.
                 scalar = gureCmd.ExecuteScalar
                 Finally
                     gureConn.Close()
                 End Try
-                aatn(fpS, rowIndex, scalar)
+                F행채우기(fpS, rowIndex, scalar)
 
 
             End If
@@ -143,7 +143,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' Runs only after the screen has finished loading. It hides the legend once no cell in column
     ''' aaqx has the aari colour, which includes the case of an empty sheet.
     ''' </summary>
-    Private Sub aavn()
+    Private Sub F범례표시갱신()
         If 화면로딩완료 Then
 
             Dim dupFound As Object = False

@@ -10,13 +10,13 @@ Partial Public Class J_CustTeltaDex1906
     Dim aari As System.Drawing.Color
 
     ''' <summary>
-    ''' Runs when a unit combo closes and works with aauq: aauq stores the unit name before the list
+    ''' Runs when a unit combo closes and works with fp_ComboDropDown: fp_ComboDropDown stores the unit name before the list
     ''' opens, and this handler reads it afterwards. If the unit changed, say from "BOX" to "EA",
     ''' the six code and quantity cells of the row are blanked. Then the row's 구분 value decides
-    ''' which cells are locked, how they are coloured and where the cursor goes, and aaur repaints
+    ''' which cells are locked, how they are coloured and where the cursor goes, and F그리드다시칠하기 repaints
     ''' the grid.
     ''' </summary>
-    Private Sub aaup(ByVal a As Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ComboCloseUp
+    Private Sub fp_ComboCloseUp(ByVal a As Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ComboCloseUp
 
         ' The row and column are kept as Object, so every Cells call converts the row with CInt.
         Dim ㅁㄴㅇㄹ, ㅇㄴㅁㄹ As Object
@@ -164,7 +164,7 @@ Partial Public Class J_CustTeltaDex1906
         ElseIf 구분값 = "혼합낱개" Then
 
             ' 혼합낱개 row: aaqx and aaqy plus both barcodes are editable, and aara and aaqz are
-            ' locked. A 구분 value outside these five kinds changes no locks, but aaur still runs.
+            ' locked. A 구분 value outside these five kinds changes no locks, but F그리드다시칠하기 still runs.
             fpS.Cells(CInt(ㅁㄴㅇㄹ), aaqx).BackColor = 기본색
             fpS.Cells(CInt(ㅁㄴㅇㄹ), aaqx).Locked = False
             fpS.Cells(CInt(ㅁㄴㅇㄹ), aaqy).BackColor = 기본색
@@ -186,7 +186,7 @@ Partial Public Class J_CustTeltaDex1906
 
         '바코드 행 색상 표기--------------------------------------------------------------------------------------------------
 
-        aaur()
+        F그리드다시칠하기()
 
         ' Cleared so that a close-up without a preceding drop-down compares against an empty
         ' previous unit.
@@ -199,7 +199,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' Stores the row's current unit name in aaqu when the combo list opens, so the close-up
     ''' handler can tell whether the choice changed.
     ''' </summary>
-    Private Sub aauq(ByVal a As Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ComboDropDown
+    Private Sub fp_ComboDropDown(ByVal a As Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ComboDropDown
 
         Dim ㅁㄴㅇㄹ, ㅇㄴㅁㄹ As Object
         ㅁㄴㅇㄹ = fp.ActiveSheet.ActiveRowIndex
@@ -216,7 +216,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' them with aarh. The active row and column are read once at the start and used for every
     ''' later step.
     ''' </summary>
-    Private Sub aaur()
+    Private Sub F그리드다시칠하기()
 
         Dim ㅈㅂㄹ As Integer
         Dim ㅇㅁㅇ As Integer

@@ -24,7 +24,7 @@ Partial Public Class J_CustTeltaDex1906
 
     Dim aarf As System.Drawing.Color
 
-    Private Sub aatg(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전표연결.Click
+    Private Sub bt전표연결_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전표연결.Click
         Dim 선택건수 As Integer
         Dim 처리건수 As Integer
         Dim 선택됨 As Boolean
@@ -95,7 +95,7 @@ Partial Public Class J_CustTeltaDex1906
                         & Format(x가상시계, eaFkVdCf4(2236526)) & eaFkVdCf4(2236546) & z전표찾기.외부용거래처명 _
                         & eaFkVdCf4(2236552) & z전표찾기.외부용품목명 & eaFkVdCf4(2236558) & z전표찾기.외부용합계금액 & eaFkVdCf4(2236564) & xID & eaFkVdCf4(2236570) & aapq
                 End If
-                aavm(행, z전표찾기.mJunNo, 연결내용)
+                F거래처ERP코드저장(행, z전표찾기.mJunNo, 연결내용)
 
             End If
         Next
@@ -109,27 +109,27 @@ Partial Public Class J_CustTeltaDex1906
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         aanz = Now()
-        aatp(sender, e)
+        btDB검색_Click(sender, e)
     End Sub
 
-    Private Sub aati(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F검색어지우기(ByVal sender As Object, ByVal e As System.EventArgs)
         tb검색.Text = ""
     End Sub
-    Private Sub aatj(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F붙여넣기검색(ByVal sender As Object, ByVal e As System.EventArgs)
         tb검색.Text = Clipboard.GetText()
-        aatp(sender, e)
+        btDB검색_Click(sender, e)
     End Sub
 
-    Private Sub aatk(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb검색.TextChanged
+    Private Sub tb검색_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb검색.TextChanged
         aanz = Now()
     End Sub
-    Private Sub aatl(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.MouseHover, gb출력기간.MouseHover
+    Private Sub fp_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.MouseHover, gb출력기간.MouseHover
     End Sub
-    Private Sub aatm(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fp.MouseMove, gb출력기간.MouseMove
+    Private Sub fp_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fp.MouseMove, gb출력기간.MouseMove
         aanz = Now()
     End Sub
 
-    Private Sub aatn(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal row As Integer, ByVal data As String)
+    Private Sub F행채우기(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal row As Integer, ByVal data As String)
 
         Dim items() As String = drSPLIT(data, eaFkVdCf4(2236576), 12, 1000)
         sheet.Cells(row, aaqy).Text = items(2)
@@ -189,11 +189,11 @@ Partial Public Class J_CustTeltaDex1906
         End If
     End Sub
 
-    Private Sub aato(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles fp.ColumnWidthChanged
+    Private Sub fp_ColumnWidthChanged(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles fp.ColumnWidthChanged
         Dim 열번호 As Integer = CInt(CallByName(e.ColumnList(0), eaFkVdCf4(2236858), CallType.Get))
     End Sub
 
-    Private Sub aatp(ByVal sender As Object, ByVal e As System.EventArgs) Handles btDB검색.Click
+    Private Sub btDB검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btDB검색.Click
 
         If cb은행명.Text = eaFkVdCf4(2236884) Then MsgBox(eaFkVdCf4(2236896)) : Exit Sub
 
@@ -242,14 +242,14 @@ Partial Public Class J_CustTeltaDex1906
         쿼리문 = eaFkVdCf4(2237956) & aapx & eaFkVdCf4(2238036) & aani & eaFkVdCf4(2238068) & 조건문 & eaFkVdCf4(2238076)
         LoadBankTransactions(쿼리문, 검색어)
     End Sub
-    Private Sub aatq(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
+    Private Sub bt저장된계좌조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
         fp.FocusRenderer = Nothing
         Me.fpS.ColumnHeader.Cells(1, 0).Value = False
         lbColor거래처중복.Visible = False
         lb거래처중복.Visible = False
         fpS_화면조정_시디(True)
         cb입출금.SelectedIndex = 0
-        aatx()
+        F계좌내역조회()
 
         For col As Integer = 0 To 9
             For row As Integer = 0 To fpS.RowCount - 1

@@ -4,17 +4,17 @@ Partial Public Class J_CustTeltaDex1906
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' One command created from each connection opened in aavf and passed to J_F신규번호 and 장부생성, so
+    ''' One command created from each connection opened in F재고이동저장 and passed to J_F신규번호 and 장부생성, so
     ''' both run on the same connection.
     ''' </summary>
     Private aane As OleDbCommand
     ''' <summary>
-    ''' Selected outgoing warehouse; aavf stops while it is 0.
+    ''' Selected outgoing warehouse; F재고이동저장 stops while it is 0.
     ''' </summary>
     Dim aank As Integer
     Private aanw As String
     ''' <summary>
-    ''' Working flags and counters that aavf resets at the start of every run and sets again as it
+    ''' Working flags and counters that F재고이동저장 resets at the start of every run and sets again as it
     ''' goes through the entry.
     ''' </summary>
     Private aaql As Boolean
@@ -27,7 +27,7 @@ Partial Public Class J_CustTeltaDex1906
 
     Private aark As Integer
     ''' <summary>
-    ''' Running counts that aavf raises on every accepted entry and never resets, so they add up
+    ''' Running counts that F재고이동저장 raises on every accepted entry and never resets, so they add up
     ''' across calls.
     ''' </summary>
     Private aarl As Integer
@@ -37,7 +37,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' deduction through aauv, a new number from J_F신규번호, then the record through 장부생성, then aave.
     ''' Any failed check shows a message and returns before a connection is opened.
     ''' </summary>
-    Private Sub aavf()
+    Private Sub F재고이동저장()
         Dim conn As OleDbConnection
         ' Every check and write below works only on the active row.
         Dim rowIndex As Integer = fpS.ActiveRowIndex
@@ -99,12 +99,12 @@ Partial Public Class J_CustTeltaDex1906
 
             '출고시 입력출고 빈칸이고 출고수량>0 일때 입력에 포커스 있고 입력출고블럭.
             If drVAL(fpS.Cells(rowIndex, aaqx).Text, True) = 0 Then
-                ' aaur runs after the cell is activated and selected, so it works on that cell.
-                fpS.SetActiveCell(rowIndex, aaqx) : fpS.AddSelection(rowIndex, aaqx, 1, 1) : aaur()
+                ' F그리드다시칠하기 runs after the cell is activated and selected, so it works on that cell.
+                fpS.SetActiveCell(rowIndex, aaqx) : fpS.AddSelection(rowIndex, aaqx, 1, 1) : F그리드다시칠하기()
                 MsgBox("입력출고가 지정되지 않았습니다.")
                 Exit Sub
             ElseIf fpS.Cells(rowIndex, aaqy).Text = "" Then
-                fpS.SetActiveCell(rowIndex, aaqy) : fpS.AddSelection(rowIndex, aaqy, 1, 1) : aaur()
+                fpS.SetActiveCell(rowIndex, aaqy) : fpS.AddSelection(rowIndex, aaqy, 1, 1) : F그리드다시칠하기()
                 MsgBox("입력출고가 지정되지 않았습니다.")
                 Exit Sub
             End If
@@ -113,7 +113,7 @@ Partial Public Class J_CustTeltaDex1906
         ' With no 수량입력 the cell is focused and nothing is written; otherwise the connection is
         ' opened and the write path below runs.
         If drVAL(fpS.Cells(rowIndex, aapd.pos("수량입력", True, True)).Text, True) = 0 Then
-            fpS.SetActiveCell(rowIndex, aapd.pos("수량입력", True, True)) : fpS.AddSelection(rowIndex, aapd.pos("수량입력", True, True), 1, 1) : aaur()
+            fpS.SetActiveCell(rowIndex, aapd.pos("수량입력", True, True)) : fpS.AddSelection(rowIndex, aapd.pos("수량입력", True, True), 1, 1) : F그리드다시칠하기()
             MsgBox("수량미입력")
             Exit Sub
         Else
@@ -160,7 +160,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' <summary>
     ''' Shows the first grid column only while multi-select is checked.
     ''' </summary>
-    Private Sub aavg(ByVal sender As Object, ByVal e As EventArgs) Handles chk다중선택.CheckedChanged
+    Private Sub chk다중선택_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chk다중선택.CheckedChanged
         If chk다중선택.Checked = True Then
             fpS.Columns(0).Visible = True
         Else
@@ -172,7 +172,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' <summary>
     ''' Clears the entry cells of a row and makes 수량입력 editable again, unless the row is skipped.
     ''' </summary>
-    Private Sub aavh(ByVal rowIndex As Integer)
+    Private Sub F행입력초기화(ByVal rowIndex As Integer)
         Dim skip As Boolean = False
 
         '/////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
@@ -194,7 +194,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' Sets J_stock.재고수량 for the row's 관리번호 to 0 when reserve is true or 1 otherwise, shows the
     ''' same value in the grid and recolours and locks the row. The flag argument is not read.
     ''' </summary>
-    Private Sub aavi(ByVal rowIndex As Integer, ByVal flag As Boolean, ByVal reserve As Boolean)
+    Private Sub F재고예약설정(ByVal rowIndex As Integer, ByVal flag As Boolean, ByVal reserve As Boolean)
         Dim conn As New OleDbConnection(ConnStr)
         Dim adapter As OleDbDataAdapter
         Dim builder As OleDbCommandBuilder
@@ -291,10 +291,10 @@ Partial Public Class J_CustTeltaDex1906
 
     ''' <summary>
     ''' Cancels the stock state of a row: J_stock.재고수량 becomes 0 and 입력출고 empty, then 구분 is set
-    ''' again from the grid quantities, aatn is called with an empty status and the row is made
+    ''' again from the grid quantities, F행채우기 is called with an empty status and the row is made
     ''' editable.
     ''' </summary>
-    Private Sub aavj(ByVal rowIndex As Integer)
+    Private Sub F재고상태취소(ByVal rowIndex As Integer)
         Dim conn As New OleDbConnection(ConnStr) : conn.Open()
         Dim adapter As OleDbDataAdapter
         Dim builder As OleDbCommandBuilder
@@ -342,7 +342,7 @@ Partial Public Class J_CustTeltaDex1906
                     ElseIf drVAL(fpS.Cells(rowIndex, aapd.pos("반품수량", True, True)).Text, True) > 0 Then
                         fpS.Cells(rowIndex, aapd.pos("구분", True, True)).Text = "반품"
                     End If
-                    aatn(fpS, rowIndex, status)
+                    F행채우기(fpS, rowIndex, status)
 
                 End If
             End With

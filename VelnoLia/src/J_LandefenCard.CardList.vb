@@ -6,7 +6,7 @@ Partial Public Class J_LandefenCard
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' zkl and zkm hold the formatted start and end dates from dt1 and dt2 that zle writes into the
+    ''' zkl and zkm hold the formatted start and end dates from dt1 and dt2 that F조회요청파일작성 writes into the
     ''' query file.
     ''' </summary>
     Private zkl, zkm As String
@@ -16,7 +16,7 @@ Partial Public Class J_LandefenCard
     ''' unchecked. The clearing below runs in both cases, but the grid and combo setup runs only
     ''' when the button becomes checked.
     ''' </summary>
-    Private Sub zky(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb카드사.CheckedChanged
+    Private Sub rb카드사_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb카드사.CheckedChanged
         ' Emptying the grid, counts and totals keeps rows from the other mode from staying on
         ' screen after a switch.
         fpS.RowCount = 0
@@ -60,8 +60,8 @@ Partial Public Class J_LandefenCard
             ' array.
             zke.fp정의(False, True)
 
-            zkz()
-            zkt()
+            F카드목록읽기()
+            F열폭적용()
 
         End If
 
@@ -72,7 +72,7 @@ Partial Public Class J_LandefenCard
     ''' Rebuilds the card list from scratch. "전체" is always item 0, followed by one "(code)nickname"
     ''' item per card-company row; a row with xxCardCode 01 and nickname Main shows as "(01)Main".
     ''' </summary>
-    Private Sub zkz()
+    Private Sub F카드목록읽기()
         cb카드명.Items.Clear()
         cb카드명.Items.Add("전체")
 
@@ -98,16 +98,16 @@ Partial Public Class J_LandefenCard
                 End With
             Next
         End If
-        ' Selecting index 0 makes "전체" the default, and zlc refuses to run with that choice.
+        ' Selecting index 0 makes "전체" the default, and bt계좌거래내역_Click refuses to run with that choice.
         cb카드명.SelectedIndex = 0
 
     End Sub
 
     ''' <summary>
     ''' Shows the registered 여신 login (xxSDN of the first matching row), or "신규등록 필요" when no row
-    ''' exists. zlb calls it after funSetup.exe exits to show the new registration.
+    ''' exists. btn아이디등록_Click calls it after funSetup.exe exits to show the new registration.
     ''' </summary>
-    Private Sub zla()
+    Private Sub F여신아이디표시()
         Dim da As New System.Data.OleDb.OleDbDataAdapter
         Dim cb As System.Data.OleDb.OleDbCommandBuilder
         Dim cnt As New System.Data.OleDb.OleDbConnection(config.ConnStr)
@@ -131,7 +131,7 @@ Partial Public Class J_LandefenCard
 
     End Sub
 
-    Private Sub zlb(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn아이디등록.Click
+    Private Sub btn아이디등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn아이디등록.Click
         Dim strFileName As String
         Dim bCopy As Boolean
 
@@ -192,50 +192,50 @@ Partial Public Class J_LandefenCard
         Dim args As String = config.ConnStr + ";" + zkj.ToString + ";" + config.xID
 
         Dim proc2 As Object = Process.Start(My.Application.Info.DirectoryPath + "\BIN\jonggun\funSetup.exe", FEncry.F암호걸기(args, False))
-        ' Waiting for the tool to exit blocks the form, so zla reads t_neco only after the tool
+        ' Waiting for the tool to exit blocks the form, so F여신아이디표시 reads t_neco only after the tool
         ' has finished writing the registration.
         proc2.WaitForExit()
 
 
-        zla()
+        F여신아이디표시()
     End Sub
 
-    Private Sub zlc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt계좌거래내역.Click
+    Private Sub bt계좌거래내역_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt계좌거래내역.Click
         Me.Cursor = Cursors.WaitCursor
-        ' Every exit path below ends with zkw(False), pairing it with this call.
-        zkw(True)
+        ' Every exit path below ends with F작업중표시(False), pairing it with this call.
+        F작업중표시(True)
         JProgressBar.Value = 10
 
         If rb여신.Checked Then '-------------------------카드통장 계좌거래내역
             ' The flag is cleared before the run, so a True value afterwards comes from this run;
-            ' zle sets it on each failure.
+            ' F조회요청파일작성 sets it on each failure.
             J_config.isErrorExist = False
 
-            zld()
-            zle()
+            F진행바초기화()
+            F조회요청파일작성()
         Else
-            ' "전체" is the placeholder zkz puts at index 0, not a real card, so no specific card
+            ' "전체" is the placeholder F카드목록읽기 puts at index 0, not a real card, so no specific card
             ' company is selected.
             If cb카드명.Text = "전체" Then
                 MsgBox("카드명을 선택해야 합니다.")
-                zld()
+                F진행바초기화()
 
-                zkw(False)
+                F작업중표시(False)
                 Exit Sub
             End If
 
             zlh()
             J_config.isErrorExist = False
-            zld()
+            F진행바초기화()
 
         End If
-        zkw(False)
+        F작업중표시(False)
     End Sub
 
     ''' <summary>
     ''' Resets the progress bar to 0 of 100 and clears the percentage label.
     ''' </summary>
-    Private Sub zld()
+    Private Sub F진행바초기화()
         JProgressBar.Value = 0
         lbPer.Text = ""
         JProgressBar.Maximum = 100
@@ -244,10 +244,10 @@ Partial Public Class J_LandefenCard
 
     ''' <summary>
     ''' Reads the first CMS login row, resolves the password, writes the query file for the
-    ''' collector, then calls result파일생성 and zlf. Every failure sets J_config.isErrorExist and
+    ''' collector, then calls result파일생성 and F결과파일읽기. Every failure sets J_config.isErrorExist and
     ''' returns before the file is handed on.
     ''' </summary>
-    Private Sub zle()
+    Private Sub F조회요청파일작성()
         JTimerPer.Start()
         JProgressBar.Value = 10
 
@@ -336,10 +336,10 @@ Partial Public Class J_LandefenCard
         End Try
         JProgressBar.Value = 50
 
-        ' result파일생성 runs first and zlf second, both only after the query file has been written.
+        ' result파일생성 runs first and F결과파일읽기 second, both only after the query file has been written.
         J_config.result파일생성()
 
-        zlf()
+        F결과파일읽기()
 
     End Sub
 

@@ -54,7 +54,7 @@ Partial Public Class J_LandefenCard
 	''' saving fpCopy throws; otherwise it saves fpCopy as XML to f02, runs the program at path on
 	''' it, deletes f02 and opens f04.
 	''' </summary>
-	Private Function zme() As Boolean
+	Private Function F엑셀내보내기() As Boolean
 		If C닷넷버전.닷넷46이상체크() = False Then Return False
 		Dim hh As Integer, s내용 As String
 		s내용 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2135188)

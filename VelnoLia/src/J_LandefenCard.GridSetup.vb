@@ -6,7 +6,7 @@ Partial Public Class J_LandefenCard
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub zlg()
+    Private Sub F그리드정의()
 
         zke = New fp유틸(fp)
         With zke
@@ -120,8 +120,8 @@ Partial Public Class J_LandefenCard
 
         zm.Close()
 
-        zld()
-        zkw(False)
+        F진행바초기화()
+        F작업중표시(False)
     End Sub
     Private Sub zlh()
 

@@ -2,18 +2,18 @@ Imports System.Data.OleDb
 Partial Public Class J_LandefenCard
     Inherits System.Windows.Forms.Form
 
-    Private Sub zll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
-        zkw(True)
+    Private Sub bt저장된계좌조회_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
+        F작업중표시(True)
         If rb여신.Checked = True Then
-            zlg()
+            F그리드정의()
         ElseIf cb카드명.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132364) Then
             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132376))
-            zkw(False)
+            F작업중표시(False)
             Exit Sub
         Else
             zlj()
         End If
-        zkw(False)
+        F작업중표시(False)
     End Sub
 
     Private Sub zlj()
@@ -87,22 +87,22 @@ Partial Public Class J_LandefenCard
             lb취소합계.Text = TRA(tot_cancel_Amount, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132308), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132342), -1, -1).Trim + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132348)
             lb취소건수.Text = tot_cancel_count & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132356)
 
-            zld()
+            F진행바초기화()
 
-            zkw(False)
+            F작업중표시(False)
         End If
     End Sub
 
 #Region " 사용자정의 서브-함수 "
-    Private Sub zlk(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JTimerChkError.Tick
+    Private Sub JTimerChkError_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JTimerChkError.Tick
         ' 2014년9월 오류발생시 종료안되는 문제 해결
         If isErrorExist = True Then
-            zld()
+            F진행바초기화()
             isErrorExist = False
         End If
     End Sub
 
-    Private Sub zlm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(11680) Then Return
         Dim i As Integer
         Dim 칼럼배열 As String
@@ -130,7 +130,7 @@ Partial Public Class J_LandefenCard
     End Sub
 #End Region
 
-    Private Sub zln(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
+    Private Sub bt전월_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Try
             dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 6) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132446))
             dt2.Value = CTOD(ENDDAY(DTOC(dt1.Value, False, 0)))
@@ -140,7 +140,7 @@ Partial Public Class J_LandefenCard
 
     End Sub
 
-    Private Sub zlo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전주.Click
+    Private Sub bt전주_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전주.Click
         Dim 요일 As Integer
         요일 = dt1.Value.DayOfWeek
         Try
@@ -152,7 +152,7 @@ Partial Public Class J_LandefenCard
 
     End Sub
 
-    Private Sub zlp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전일.Click
+    Private Sub bt전일_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전일.Click
         Try
             dt1.Value = CTOD(DTOC(dt1.Value.AddDays(-1), False, 0))
             dt2.Value = dt1.Value
@@ -161,7 +161,7 @@ Partial Public Class J_LandefenCard
         End Try
     End Sub
 
-    Private Sub zlq(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금주.Click
+    Private Sub bt금주_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt금주.Click
         Dim 요일 As Integer
         요일 = x가상시계.DayOfWeek
         Try
@@ -187,16 +187,16 @@ Partial Public Class J_LandefenCard
 
         End Try
     End Sub
-    Private Sub zlt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDB검색.Click
-        zkw(True)
+    Private Sub btDB검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDB검색.Click
+        F작업중표시(True)
         If rb여신.Checked = True Then
             zlv()
         Else
             zlw()
         End If
-        zkw(False)
+        F작업중표시(False)
     End Sub
-    Private Sub zlu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn회사변경.Click
+    Private Sub btn회사변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn회사변경.Click
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(11684) Then Return
         Dim frm회사선택 As New 기초정보등록_회사선택
         frm회사선택.ShowDialog()
@@ -208,14 +208,14 @@ Partial Public Class J_LandefenCard
             lb합계.Text = ""
 
             If frm회사선택.send사업자번호Autokey = 1 Then
-                zku()
+                F회사정보읽기()
             Else
                 zkj = frm회사선택.send사업자번호Autokey
                 zkk = frm회사선택.send사업자번호
                 lb회사정보.Text = frm회사선택.send상호 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132518) + frm회사선택.send사업자번호
             End If
-            zkz()
-            zla()
+            F카드목록읽기()
+            F여신아이디표시()
             If rb카드사.Checked = True Then
                 lb카드내역안내.Visible = True
                 lb카드내역안내.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132524)

@@ -35,11 +35,11 @@ Partial Public Class J_LandefenCard
     Private zkh As String
     ''' <summary>
     ''' zki stays False until the startup routine finishes, so CheckedChanged events raised during
-    ''' setup do not rebuild the grid definition in zkx.
+    ''' setup do not rebuild the grid definition in rb여신_CheckedChanged.
     ''' </summary>
     Private zki As Boolean
     ''' <summary>
-    ''' zkj is set to 1 by zku and later passed to the helper program that zkv starts.
+    ''' zkj is set to 1 by F회사정보읽기 and later passed to the helper program that btn카드등록_Click starts.
     ''' </summary>
     Private zkj As Integer
     Private zkk As String
@@ -65,20 +65,20 @@ Partial Public Class J_LandefenCard
     ''' value loaded at startup, so unchanged settings are never rewritten. Nothing is saved unless
     ''' zz_Running is true.
     ''' </summary>
-    Private Sub zkq(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub J_LandefenCard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Not zz_Running Then Exit Sub
         WindowState = FormWindowState.Normal
         If zjn <> zjq And zjq <> "" Then cfg(zjm, zjq)
         If zjt <> zjw And zjw <> "" Then cfg(zjs, zjw)
-        ' A checked rb여신 saves "N" and otherwise "Y", matching zks, where "Y" checks rb카드사.
+        ' A checked rb여신 saves "N" and otherwise "Y", matching F화면배치적용, where "Y" checks rb카드사.
         If rb여신.Checked Then zkb = "N" Else zkb = "Y"
         If zjz <> zkb Then cfg(zjy, zkb)
     End Sub
-    Private Sub zkr(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub J_LandefenCard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If zz_Running Then
             zke = New fp유틸(fp)
             ' Nine columns are defined, and the three amount columns use the xxPICGUM format. The
-            ' order here fixes each column's index, which zks and zkt use to pick its 3-character
+            ' order here fixes each column's index, which F화면배치적용 and F열폭적용 use to pick its 3-character
             ' width from the layout string.
             zke.spFIELD = New String(,) { _
                 {"거래일자", "", ""}, _
@@ -104,20 +104,20 @@ Partial Public Class J_LandefenCard
             lb조회일시.Text = "" : lb안내.Text = "" : lb건수.Text = "" : lb합계.Text = "" : lb취소합계.Text = "" : lb취소건수.Text = ""
             lb카드내역안내.Visible = True
             lb카드내역안내.Text = "계좌거래내역 조회 후 내역이 사용하시는 통장내역과 다를경우 '컬럼순서 재조정' 버튼을 누르시면 컬럼을 재조정 할 수 있습니다."
-            ' Checking rb여신 can raise zkx. Because zki is still False, zkx only resets labels,
+            ' Checking rb여신 can raise rb여신_CheckedChanged. Because zki is still False, rb여신_CheckedChanged only resets labels,
             ' panels and widths and does not redefine the grid.
             rb여신.Checked = True
             Button1.Text = "컬럼순서 재조정"
             cb일자기준.SelectedIndex = 0
             pn여신.Location = New Point(115, 60)
-            ' zku must run first so company data is loaded before zks applies the saved layout.
-            ' zki becomes True only after zkz and zla, and zkw(False) then hides pb시디.
-            zku() '업체 코드 및 업체 아이디 가져오기
-            zks()
-            zkz()
-            zla()
+            ' F회사정보읽기 must run first so company data is loaded before F화면배치적용 applies the saved layout.
+            ' zki becomes True only after F카드목록읽기 and F여신아이디표시, and F작업중표시(False) then hides pb시디.
+            F회사정보읽기() '업체 코드 및 업체 아이디 가져오기
+            F화면배치적용()
+            F카드목록읽기()
+            F여신아이디표시()
             zki = True
-            zkw(False)
+            F작업중표시(False)
         End If
     End Sub
     ''' <summary>
@@ -125,7 +125,7 @@ Partial Public Class J_LandefenCard
     ''' followed by one 3-character width per grid column starting at position 19. Only the branch
     ''' for the current view is read.
     ''' </summary>
-    Private Sub zks()
+    Private Sub F화면배치적용()
         If zz_Running Then
             Dim i As Integer
             Dim j As Integer
@@ -167,7 +167,7 @@ Partial Public Class J_LandefenCard
     ''' zjp (or zjv) prefixed by zkc takes precedence over the saved setting, which in turn takes
     ''' precedence over the default.
     ''' </summary>
-    Private Sub zkt()
+    Private Sub F열폭적용()
         If zz_Running Then
             Dim i As Integer
             Dim j As Integer
@@ -210,7 +210,7 @@ Partial Public Class J_LandefenCard
     ''' Company identifiers are read from MN_card_conf by PROGRAMCODE, a matching M_Company row is
     ''' ensured, and the company label is filled.
     ''' </summary>
-    Private Sub zku()
+    Private Sub F회사정보읽기()
         Dim compId As String
         Dim signalId As String
         Dim adapter As OleDbDataAdapter
@@ -289,9 +289,9 @@ Partial Public Class J_LandefenCard
     End Sub
     ''' <summary>
     ''' Helper files are downloaded, checked, and used to launch the company ID registration
-    ''' program. The method waits for that program to exit and then calls zkz.
+    ''' program. The method waits for that program to exit and then calls F카드목록읽기.
     ''' </summary>
-    Private Sub zkv(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn카드등록.Click
+    Private Sub btn카드등록_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn카드등록.Click
         Dim mdbName As String
         Dim 재조립 As Boolean
         If zz_Running Then
@@ -339,15 +339,15 @@ Partial Public Class J_LandefenCard
             Dim launchArgs As String = ConnStr & ";" & zkj.ToString & ";" & xID
             Dim launched As Object
             launched = Process.Start(My.Application.Info.DirectoryPath & "\" & exePath, FEncry.F암호걸기(launchArgs, False))
-            ' WaitForExit blocks this form until the helper ends, and only then does zkz run.
+            ' WaitForExit blocks this form until the helper ends, and only then does F카드목록읽기 run.
             launched.WaitForExit()
-            zkz()
+            F카드목록읽기()
         End If
     End Sub
     ''' <summary>
     ''' show toggles pb시디 together with the cursor.
     ''' </summary>
-    Private Sub zkw(ByVal show As Boolean)
+    Private Sub F작업중표시(ByVal show As Boolean)
         pb시디.Visible = show
         If show Then
             Me.Cursor = Cursors.WaitCursor
@@ -359,7 +359,7 @@ Partial Public Class J_LandefenCard
     ''' Switching views clears the totals. For the credit-association view, it also sets button
     ''' access from ChkPass and swaps the panels.
     ''' </summary>
-    Private Sub zkx(ByVal sender As Object, ByVal e As System.EventArgs) Handles rb여신.CheckedChanged
+    Private Sub rb여신_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rb여신.CheckedChanged
         If zz_Running Then
             lb건수.Text = "" : lb합계.Text = "" : lb취소합계.Text = "" : lb취소건수.Text = ""
             If rb여신.Checked Then
@@ -389,10 +389,10 @@ Partial Public Class J_LandefenCard
                         {"이용카드번호", "", ""}}
                     zke.fp정의(False, True)
                 End If
-                ' The rows are cleared before zla and zkt reapply the view's widths.
+                ' The rows are cleared before F여신아이디표시 and F열폭적용 reapply the view's widths.
                 fpS.RowCount = 0
-                zla()
-                zkt()
+                F여신아이디표시()
+                F열폭적용()
             End If
         End If
     End Sub

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class J_LandefenCard
     Inherits System.Windows.Forms.Form
 
-    Private Sub zlf()
+    Private Sub F결과파일읽기()
         JProgressBar.Value = 80
         Dim adp As OleDbDataAdapter
         Dim recordCnt As Integer
@@ -208,7 +208,7 @@ Partial Public Class J_LandefenCard
 
         '올디스변경내역에 추가
 
-        zlg()
+        F그리드정의()
 
 
     End Sub

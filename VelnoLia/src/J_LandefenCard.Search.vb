@@ -4,7 +4,7 @@ Partial Public Class J_LandefenCard
     ''' <summary>
     ''' Searches TBZA by name and by the date column chosen in cb일자기준, fills fpS with one row per
     ''' record, then writes the total and cancelled sums and counts to the labels before calling
-    ''' zld.
+    ''' F진행바초기화.
     ''' </summary>
     Private Sub zlv()
         Dim totalSum As Decimal
@@ -138,12 +138,12 @@ Partial Public Class J_LandefenCard
         ' matters if the connection was left open.
         CN.Close()
 
-        zld()
+        F진행바초기화()
     End Sub
 
     ''' <summary>
     ''' Searches TBZA by name, card name and a ZA_drOrdClass range, fills fpS, colours each amount
-    ''' by the row's cancel status and writes the totals, then calls zld.
+    ''' by the row's cancel status and writes the totals, then calls F진행바초기화.
     ''' </summary>
     Private Sub zlw()
         Dim totalSum As Decimal
@@ -262,20 +262,20 @@ Partial Public Class J_LandefenCard
         Me.lb취소합계.Text = util.TRA(cancelSum, "취소 실적액", "N", -1, -1).Trim & "원"
         Me.lb취소건수.Text = cancelCount & "건"
 
-        zld()
+        F진행바초기화()
     End Sub
 
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        ' Only Enter starts a search; Handled stops further processing of the key before zlt runs.
+        ' Only Enter starts a search; Handled stops further processing of the key before btDB검색_Click runs.
         If e.KeyCode = Keys.Return Then
             e.Handled = True
-            zlt(sender, e)
+            btDB검색_Click(sender, e)
         End If
     End Sub
 
     ''' <summary>
-    ''' Copies fpS cell by cell into fpCopyS on a new FpSpread, then calls zme; an error from the copy
-    ''' is shown and zme is not run.
+    ''' Copies fpS cell by cell into fpCopyS on a new FpSpread, then calls F엑셀내보내기; an error from the copy
+    ''' is shown and F엑셀내보내기 is not run.
     ''' </summary>
     Private Sub bt액셀출력_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt액셀출력.Click
         Dim drpath As String = util.F엑셀파일저장폴더() ' 폴더 지정
@@ -301,9 +301,9 @@ Partial Public Class J_LandefenCard
             Exit Sub
         End Try
         Try
-            zme()
+            F엑셀내보내기()
         Catch ex As Exception
-            ' Any failure inside zme gets this same message.
+            ' Any failure inside F엑셀내보내기 gets this same message.
             MsgBox("파일이 존재하거나 사용중입니다.")
         End Try
     End Sub
