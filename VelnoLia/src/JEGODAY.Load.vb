@@ -8,42 +8,42 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
     ''' Set to True only at the end of Load, after the saved settings have been applied to the
     ''' controls.
     ''' </summary>
-    Dim ablh As Boolean '화면의 로드완료상태
+    Dim is로드완료 As Boolean '화면의 로드완료상태
     ''' <summary>
-    ''' Worker thread created by the print button to run abtt; both the stop button and Closing
+    ''' Worker thread created by the print button to run F재고장부작성; both the stop button and Closing
     ''' abort it.
     ''' </summary>
-    Dim abli As Threading.Thread
+    Dim th작업 As Threading.Thread
     ''' <summary>
     ''' Progress count that 진행바갱신 copies into PBar1 on each timer tick; 작업모드설정 resets it to 0.
     ''' </summary>
-    Dim ablj As Integer '진행바
+    Dim n진행바 As Integer '진행바
     ''' <summary>
-    ''' Polled by Timer1_Tick; once it is True, the tick leaves work mode and shows abok, and 작업모드설정
+    ''' Polled by Timer1_Tick; once it is True, the tick leaves work mode and shows frm출력, and 작업모드설정
     ''' clears it again so the preview is shown only once per run.
     ''' </summary>
-    Dim ablk As Boolean
+    Dim is작업완료 As Boolean
     ''' <summary>
-    ''' abll holds the ToSECOND(Now) value taken when work mode starts, for the elapsed-time label;
+    ''' n작업시작초 holds the ToSECOND(Now) value taken when work mode starts, for the elapsed-time label;
     ''' ablm is filled by JIGARR만들기, and -1 there cancels printing.
     ''' </summary>
-    Dim abll, ablm As Integer
-    Dim abln() As Integer '본지점의 지점번호들
+    Dim n작업시작초, ablm As Integer
+    Dim a지점번호() As Integer '본지점의 지점번호들
     ''' <summary>
     ''' The dt1 and dt2 dates as DTOC strings, which are passed to DemoCheck.
     ''' </summary>
     Dim ablo, ablp As String '출력기간
     Dim ablq, ablr As Integer '사용가능기간.
-    Dim ablt() As String ' 양식들..
+    Dim a양식목록() As String ' 양식들..
     ''' <summary>
-    ''' aboe is the key given to cfg and cfgRead, abof is the fallback when nothing is stored, and
-    ''' abog keeps the string as loaded so Closing can tell whether anything changed.
+    ''' c환경키 is the key given to cfg and cfgRead, c환경기본값 is the fallback when nothing is stored, and
+    ''' c환경로딩값 keeps the string as loaded so Closing can tell whether anything changed.
     ''' </summary>
-    Dim aboe As String '파일이름
-    Dim abof As String '기본문자열
-    Dim abog As String '로딩값
-    Dim abok As frmPRINT
-    Dim abol As C지점고정
+    Dim c환경키 As String '파일이름
+    Dim c환경기본값 As String '기본문자열
+    Dim c환경로딩값 As String '로딩값
+    Dim frm출력 As frmPRINT
+    Dim o지점고정 As C지점고정
 
 
     ''' <summary>
@@ -74,9 +74,9 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         st += StrIF(ck마이너스재고제외.Checked, "O", "N")
         st += StrIF(ck한건소계표시.Checked, "O", "N")
         ' The setting is written only when the string differs from the one loaded.
-        If abog <> st Then Call cfg(aboe, st)
+        If c환경로딩값 <> st Then Call cfg(c환경키, st)
         ' Stops a running build so the worker does not keep going after the form is gone.
-        If Not abli Is Nothing Then abli.Abort()
+        If Not th작업 Is Nothing Then th작업.Abort()
     End Sub
 
     Private Sub JEGODAY_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -93,7 +93,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         TabPage2.BackColor = Me.BackColor
         ' Each DataSource must be bound before Load restores its SelectedIndex from the saved
         ' string.
-        cb양식.DataSource = ablt
+        cb양식.DataSource = a양식목록
         cb양식.MaxDropDownItems = 20
         bt양식변경.Visible = ChkPass("일계표양식변경", 70, "")
         cb재고평가법.DataSource = New String() {"최종매입원가/ 품목등록원가", "최저매입원가 / 품목등록원가", "최고매입원가 / 품목등록원가", "전체평균매입원가 / 품목등록원가", "계정과목별평균매입원가 / 품목등록원가"}
@@ -102,30 +102,30 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         cb재고평가법.SelectedIndex = svFJEGOGUM - 1
         cb품목정렬.DataSource = NTXITEM(-1, "", "")
         cb품목정렬.MaxDropDownItems = 20
-        Call abol.F지점준비(Me.lst지점, Me.rd본사, Me.rd지점, Me.rd본지점, Me.Tab지점, gb본지점선택)
-        abog = cfgRead(aboe, abof, "") '불러오기
-        ' If nothing is stored, the defaults in abof are parsed instead, so the SUBS reads below
+        Call o지점고정.F지점준비(Me.lst지점, Me.rd본사, Me.rd지점, Me.rd본지점, Me.Tab지점, gb본지점선택)
+        c환경로딩값 = cfgRead(c환경키, c환경기본값, "") '불러오기
+        ' If nothing is stored, the defaults in c환경기본값 are parsed instead, so the SUBS reads below
         ' always get a string.
-        If abog = "" Then abog = abof
-        cb양식.SelectedIndex = CInt(drVAL(SUBS(abog, 1, 2), True))
-        ck전체출력.Checked = BooIF(SUBS(abog, 3, 1) = "O", True, False)
-        rd입출고있는품목only.Checked = BooIF(SUBS(abog, 4, 1) = "O", True, False)
-        ck제외.Checked = BooIF(SUBS(abog, 5, 1) = "O", True, False)
-        ck이름없는.Checked = BooIF(SUBS(abog, 6, 1) = "O", True, False)
-        rd기말재고.Checked = BooIF(SUBS(abog, 7, 1) = "O", True, False)
-        ck자유품목제외.Checked = BooIF(SUBS(abog, 8, 1) = "O", True, False)
-        cb품목정렬.SelectedIndex = CInt(drVAL(SUBS(abog, 9, 2), True))
-        ck소계.Checked = BooIF(SUBS(abog, 11, 1) = "O", True, False)
-        ck관리코드출력.Checked = BooIF(SUBS(abog, 12, 1) = "O", True, False)
-        rd입출고OR재고있는품목only.Checked = BooIF(SUBS(abog, 13, 1) = "O", True, False)
-        rdonly해제.Checked = BooIF(SUBS(abog, 14, 1) = "O", True, False)
-        rd입출고AND재고있는품목only.Checked = BooIF(SUBS(abog, 15, 1) = "O", True, False)
-        ck오늘.Checked = BooIF(SUBS(abog, 16, 1) = "O", True, False)
-        ck소계만출력.Checked = BooIF(SUBS(abog, 17, 1) = "O", True, False)
-        rd입출고없고재고있는품목only.Checked = BooIF(SUBS(abog, 18, 1) = "O", True, False)
-        rd마이너스현재고only.Checked = BooIF(SUBS(abog, 19, 1) = "O", True, False)
-        ck마이너스재고제외.Checked = BooIF(SUBS(abog, 20, 1) = "O", True, False)
-        ck한건소계표시.Checked = BooIF(SUBS(abog, 21, 1) = "O", True, False)
+        If c환경로딩값 = "" Then c환경로딩값 = c환경기본값
+        cb양식.SelectedIndex = CInt(drVAL(SUBS(c환경로딩값, 1, 2), True))
+        ck전체출력.Checked = BooIF(SUBS(c환경로딩값, 3, 1) = "O", True, False)
+        rd입출고있는품목only.Checked = BooIF(SUBS(c환경로딩값, 4, 1) = "O", True, False)
+        ck제외.Checked = BooIF(SUBS(c환경로딩값, 5, 1) = "O", True, False)
+        ck이름없는.Checked = BooIF(SUBS(c환경로딩값, 6, 1) = "O", True, False)
+        rd기말재고.Checked = BooIF(SUBS(c환경로딩값, 7, 1) = "O", True, False)
+        ck자유품목제외.Checked = BooIF(SUBS(c환경로딩값, 8, 1) = "O", True, False)
+        cb품목정렬.SelectedIndex = CInt(drVAL(SUBS(c환경로딩값, 9, 2), True))
+        ck소계.Checked = BooIF(SUBS(c환경로딩값, 11, 1) = "O", True, False)
+        ck관리코드출력.Checked = BooIF(SUBS(c환경로딩값, 12, 1) = "O", True, False)
+        rd입출고OR재고있는품목only.Checked = BooIF(SUBS(c환경로딩값, 13, 1) = "O", True, False)
+        rdonly해제.Checked = BooIF(SUBS(c환경로딩값, 14, 1) = "O", True, False)
+        rd입출고AND재고있는품목only.Checked = BooIF(SUBS(c환경로딩값, 15, 1) = "O", True, False)
+        ck오늘.Checked = BooIF(SUBS(c환경로딩값, 16, 1) = "O", True, False)
+        ck소계만출력.Checked = BooIF(SUBS(c환경로딩값, 17, 1) = "O", True, False)
+        rd입출고없고재고있는품목only.Checked = BooIF(SUBS(c환경로딩값, 18, 1) = "O", True, False)
+        rd마이너스현재고only.Checked = BooIF(SUBS(c환경로딩값, 19, 1) = "O", True, False)
+        ck마이너스재고제외.Checked = BooIF(SUBS(c환경로딩값, 20, 1) = "O", True, False)
+        ck한건소계표시.Checked = BooIF(SUBS(c환경로딩값, 21, 1) = "O", True, False)
         ' Six of the radio buttons and rdonly해제 form one exclusive choice. If none of the six came
         ' out checked, for example from a default or short string, rdonly해제 is selected so that
         ' one choice is always set.
@@ -142,7 +142,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         Call PART아이디별LOAD(분류, 품목조건)
         ' When PART아이디별LOAD returns a non-empty 분류, the 출력대분류 button is hidden.
         If 분류.Length > 0 Then bt출력대분류.Visible = False
-        ablh = True
+        is로드완료 = True
         Call GET날짜구하기(sender, e)
     End Sub
 
@@ -171,32 +171,32 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         진행바갱신()
         ' Elapsed seconds since the job started; the label is left alone until at least one second
         ' has passed.
-        Dim nSEC As Integer = ToSECOND(Now) - abll
+        Dim nSEC As Integer = ToSECOND(Now) - n작업시작초
         If nSEC > 0 Then lbTIME.Text = ToTIME(nSEC, False)
-        If ablk = True Then
+        If is작업완료 = True Then
             Call 작업모드설정(False)
             ' When the 진행바표시 setting is 0, the preview opens as an MDI child of n메인폼; otherwise it
             ' opens as a free window.
             If cfg숫자("진행바표시", , "") = 0 Then
-                abok.MdiParent = n메인폼
+                frm출력.MdiParent = n메인폼
             End If
-            abok.Show()
+            frm출력.Show()
         End If
     End Sub
 
     Private Sub 진행바갱신()
-        ' Skips the update when Maximum is not positive, which would divide by zero, or when ablj
-        ' is past Maximum, which ProgressBar.Value rejects. For example, ablj 25 with Maximum 200
+        ' Skips the update when Maximum is not positive, which would divide by zero, or when n진행바
+        ' is past Maximum, which ProgressBar.Value rejects. For example, n진행바 25 with Maximum 200
         ' shows 12.5%.
-        If PBar1.Maximum <= 0 Or ablj > PBar1.Maximum Then Exit Sub
-        PBar1.Value = ablj
+        If PBar1.Maximum <= 0 Or n진행바 > PBar1.Maximum Then Exit Sub
+        PBar1.Value = n진행바
         lbPer.Text = ROUND(PBar1.Value / PBar1.Maximum * 100, 1)
         lbPer.Text += "%"
     End Sub
 
     Private Sub 작업모드설정(ByVal nMODE As Boolean)
         GC.Collect()
-        ablk = False
+        is작업완료 = False
         ' True starts the timer and locks every input group; False stops the timer and unlocks
         ' them.
         Timer1.Enabled = nMODE
@@ -206,7 +206,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         gb포함조건.Enabled = Not nMODE
         gb출력기간.Enabled = Not nMODE
         If nMODE = True Then
-            abll = ToSECOND(Now)
+            n작업시작초 = ToSECOND(Now)
             bt종료.Text = "작업중지"
             lb안내.Text = "진행중인 작업을 중지합니다."
         Else
@@ -219,7 +219,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         End If
         Call F라이트제한()
         ' Resets the bar to zero in both directions, so each run starts from 0%.
-        ablj = 0 '진행바
+        n진행바 = 0 '진행바
         Call 진행바갱신()
     End Sub
 
@@ -229,7 +229,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         If bt종료.Text = "닫기(&Q)" Then
             Me.Close()
         Else
-            abli.Abort()
+            th작업.Abort()
             Call 작업모드설정(False)
         End If
     End Sub
@@ -241,7 +241,7 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         If DemoCheck(ablo, ablp, ablq, ablr, True) = False Then Exit Sub
         ' Builds the branch numbers from the list and radio buttons. If ablm comes back as -1, the
         ' form is put back in idle mode without starting a job.
-        abln = abol.JIGARR만들기(Me.lst지점, ablm, Me.rd본사.Checked, Me.rd지점.Checked, False)
+        a지점번호 = o지점고정.JIGARR만들기(Me.lst지점, ablm, Me.rd본사.Checked, Me.rd지점.Checked, False)
         If ablm = -1 Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Call 작업모드설정(False)
@@ -254,16 +254,16 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         If ck소계만출력.Checked = True Then ck소계.Checked = True
         Call 작업모드설정(True)
         ' A new preview form is made for each run and added to al독립폼 before the thread starts; the
-        ' timer shows it once ablk turns True.
-        abok = New frmPRINT
+        ' timer shows it once is작업완료 turns True.
+        frm출력 = New frmPRINT
 
-        al독립폼.Add(New Object() {abok, ""})
+        al독립폼.Add(New Object() {frm출력, ""})
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        ' abtt runs on the worker thread, while Timer1 on the UI thread polls ablj and ablk to
+        ' F재고장부작성 runs on the worker thread, while Timer1 on the UI thread polls n진행바 and is작업완료 to
         ' update the screen.
-        abli = New Threading.Thread(AddressOf Me.abtt)
-        abli.Start()
+        th작업 = New Threading.Thread(AddressOf Me.F재고장부작성)
+        th작업.Start()
     End Sub
     '//[E-N-D]---------------------------------------------------------------------
 

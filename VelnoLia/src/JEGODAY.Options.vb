@@ -97,50 +97,50 @@ Partial Public Class JEGODAY
     End Sub
 
     Private Sub subg_피변수값읽(ByVal row의fp행 As Integer)
-        abmc = abok.fpS.Cells(row의fp행, abow).Value
-        abmi = abok.fpS.Cells(row의fp행, abqg).Value
-        abmj = abok.fpS.Cells(row의fp행, abqf).Value
-        abmk = abok.fpS.Cells(row의fp행, abqe).Value
-        abml = abok.fpS.Cells(row의fp행, abqj).Value
-        abnc = abok.fpS.Cells(row의fp행, abpf).Value
-        aboa = abok.fpS.Cells(row의fp행, abpe).Text
-        abng = abok.fpS.Cells(row의fp행, abqk).Value
-        abnh = abok.fpS.Cells(row의fp행, abql).Value
-        abni = abok.fpS.Cells(row의fp행, abqm).Value
-        abnk = abok.fpS.Cells(row의fp행, abqn).Value
-        abnl = abok.fpS.Cells(row의fp행, abqo).Value
-        abnm = abok.fpS.Cells(row의fp행, abqp).Value
-        abnn = abok.fpS.Cells(row의fp행, abqq).Value
-        abno = abok.fpS.Cells(row의fp행, abqr).Value
-        abnp = abok.fpS.Cells(row의fp행, abqs).Value
-        abnq = abok.fpS.Cells(row의fp행, abqt).Value
-        abnr = abok.fpS.Cells(row의fp행, abqu).Value
-        abns = abok.fpS.Cells(row의fp행, abqv).Value
-        abnt = abok.fpS.Cells(row의fp행, abrc).Value
-        abnu = abok.fpS.Cells(row의fp행, abqw).Value
-        abnv = abok.fpS.Cells(row의fp행, abqx).Value
-        abnw = abok.fpS.Cells(row의fp행, abqy).Value
-        abnx = abok.fpS.Cells(row의fp행, abqz).Value
-        abny = abok.fpS.Cells(row의fp행, abra).Value
-        abnz = abok.fpS.Cells(row의fp행, abrb).Value
-        abob = abok.fpS.Cells(row의fp행, abrd).Value
-        aboc = abok.fpS.Cells(row의fp행, abre).Value
-        abmt = abok.fpS.Cells(row의fp행, abrf).Value
-        abmu = abok.fpS.Cells(row의fp행, abrg).Value
-        abmv = abok.fpS.Cells(row의fp행, abrh).Value
-        abmw = abok.fpS.Cells(row의fp행, abri).Value
-        abmx = abok.fpS.Cells(row의fp행, abrj).Value
-        abmy = abok.fpS.Cells(row의fp행, abrk).Value
-        abmz = abok.fpS.Cells(row의fp행, abrl).Value
-        abna = abok.fpS.Cells(row의fp행, abrm).Value
-        abnb = abok.fpS.Cells(row의fp행, abrn).Value
-        abnd = abok.fpS.Cells(row의fp행, abro).Value
-        abne = util.ABS(CDec(abok.fpS.Cells(row의fp행, abrp).Value))
+        abmc = frm출력.fpS.Cells(row의fp행, abow).Value
+        abmi = frm출력.fpS.Cells(row의fp행, abqg).Value
+        abmj = frm출력.fpS.Cells(row의fp행, abqf).Value
+        abmk = frm출력.fpS.Cells(row의fp행, abqe).Value
+        abml = frm출력.fpS.Cells(row의fp행, abqj).Value
+        abnc = frm출력.fpS.Cells(row의fp행, abpf).Value
+        aboa = frm출력.fpS.Cells(row의fp행, abpe).Text
+        abng = frm출력.fpS.Cells(row의fp행, abqk).Value
+        abnh = frm출력.fpS.Cells(row의fp행, abql).Value
+        abni = frm출력.fpS.Cells(row의fp행, abqm).Value
+        abnk = frm출력.fpS.Cells(row의fp행, abqn).Value
+        abnl = frm출력.fpS.Cells(row의fp행, abqo).Value
+        abnm = frm출력.fpS.Cells(row의fp행, abqp).Value
+        abnn = frm출력.fpS.Cells(row의fp행, abqq).Value
+        abno = frm출력.fpS.Cells(row의fp행, abqr).Value
+        abnp = frm출력.fpS.Cells(row의fp행, abqs).Value
+        abnq = frm출력.fpS.Cells(row의fp행, abqt).Value
+        abnr = frm출력.fpS.Cells(row의fp행, abqu).Value
+        abns = frm출력.fpS.Cells(row의fp행, abqv).Value
+        abnt = frm출력.fpS.Cells(row의fp행, abrc).Value
+        abnu = frm출력.fpS.Cells(row의fp행, abqw).Value
+        abnv = frm출력.fpS.Cells(row의fp행, abqx).Value
+        abnw = frm출력.fpS.Cells(row의fp행, abqy).Value
+        abnx = frm출력.fpS.Cells(row의fp행, abqz).Value
+        abny = frm출력.fpS.Cells(row의fp행, abra).Value
+        abnz = frm출력.fpS.Cells(row의fp행, abrb).Value
+        abob = frm출력.fpS.Cells(row의fp행, abrd).Value
+        aboc = frm출력.fpS.Cells(row의fp행, abre).Value
+        abmt = frm출력.fpS.Cells(row의fp행, abrf).Value
+        abmu = frm출력.fpS.Cells(row의fp행, abrg).Value
+        abmv = frm출력.fpS.Cells(row의fp행, abrh).Value
+        abmw = frm출력.fpS.Cells(row의fp행, abri).Value
+        abmx = frm출력.fpS.Cells(row의fp행, abrj).Value
+        abmy = frm출력.fpS.Cells(row의fp행, abrk).Value
+        abmz = frm출력.fpS.Cells(row의fp행, abrl).Value
+        abna = frm출력.fpS.Cells(row의fp행, abrm).Value
+        abnb = frm출력.fpS.Cells(row의fp행, abrn).Value
+        abnd = frm출력.fpS.Cells(row의fp행, abro).Value
+        abne = util.ABS(CDec(frm출력.fpS.Cells(row의fp행, abrp).Value))
         abnf = abnd - abne
-        abmp = abok.fpS.Cells(row의fp행, abqi).Value
-        abmq = abok.fpS.Cells(row의fp행, abqh).Value
-        abmr = abok.fpS.Cells(row의fp행, abrq).Value
-        abms = abok.fpS.Cells(row의fp행, abrr).Value
+        abmp = frm출력.fpS.Cells(row의fp행, abqi).Value
+        abmq = frm출력.fpS.Cells(row의fp행, abqh).Value
+        abmr = frm출력.fpS.Cells(row의fp행, abrq).Value
+        abms = frm출력.fpS.Cells(row의fp행, abrr).Value
         If abmc = 99 Then
             abmd = 0 : abmh = 0
             abmj = 0 : abmf = 0 : abmg = 0
@@ -198,7 +198,7 @@ Partial Public Class JEGODAY
             tb소계유효길이.Text = 0
         End If
         With frm
-            .SubTitle = New String() {util.YEAR4(ablo) & "" & util.YEAR4(ablp), ItemUT.JIG_NAME_PR(ablm, abln), MainUt.P정렬범위(str정렬명, tb품목시작범위.Text, tb품목끝범위.Text, True, True)}
+            .SubTitle = New String() {util.YEAR4(ablo) & "" & util.YEAR4(ablp), ItemUT.JIG_NAME_PR(ablm, a지점번호), MainUt.P정렬범위(str정렬명, tb품목시작범위.Text, tb품목끝범위.Text, True, True)}
         End With
 
         sql = "" & str조건 & "" & str조건2
@@ -230,9 +230,9 @@ Partial Public Class JEGODAY
         ablv.DefaultView.Sort = ""
 
         str지점목록 = ""
-        If abln.Length > 0 Then
-            For 순번 = 0 To abln.Length - 1
-                str지점목록 = str지점목록 & abln(순번) & ""
+        If a지점번호.Length > 0 Then
+            For 순번 = 0 To a지점번호.Length - 1
+                str지점목록 = str지점목록 & a지점번호(순번) & ""
             Next
             str지점목록 = util.drLEFT(str지점목록, str지점목록.Length - 1)
             If config.XDB = "" Then

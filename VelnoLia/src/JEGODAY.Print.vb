@@ -28,7 +28,7 @@ Partial Public Class JEGODAY
     Private nLev2 As Integer
 
     ''' <summary>
-    ''' Print form created per run in btPrint_Click. abvk writes its column table into this
+    ''' Print form created per run in btPrint_Click. F출력칼럼표 writes its column table into this
     ''' form's spEXTEND.
     ''' </summary>
     Private m_frmPRINTs_자료제외 As frmPRINT
@@ -36,7 +36,7 @@ Partial Public Class JEGODAY
 
 
     '// 양식 지정하면 -> 미리 지정된 배열을 스프레드에 배열에 넣어준다.
-    Private Function abvk() As String(,)
+    Private Function F출력칼럼표() As String(,)
         ' Fills the frmPRINT instance's spEXTEND with 86 fixed column definitions (rows 0 to 85),
         ' so it needs m_frmPRINTs_자료제외 to exist already; in the shown code that object is only
         ' created in btPrint_Click. Column 0 of each row is a caret-separated definition string

@@ -97,7 +97,7 @@ Partial Public Class JEGODAY
         ' the last row written.
         intRowCountPrint = -1
         For irow = 0 To ablz.Rows.Count - 1
-            ablj = ablj + 1
+            n진행바 = n진행바 + 1
             drv = abma(irow)
             tmpInt = CInt(drv.Item(Me.aboz))
             intRemCode = CInt(drv.Item(Me.abpi))

@@ -9,9 +9,9 @@ Partial Public Class JEGODAY
     ''' <summary>
     ''' Builds the whole report in one pass. It chooses the grid layout from cb양식, opens an OLE DB
     ''' connection and, when valuation is on, prepares a CSUNIB over the period ablo to ablp. It
-    ''' counts the rows, runs the sql품목수불 query and filters each row. abuh fills the per-row fields
-    ''' that are then written to abok's grid. Finally it trims the grid and shows totals. Every
-    ''' early exit restores the cursor and calls 작업모드설정(False), and ablk stays unset.
+    ''' counts the rows, runs the sql품목수불 query and filters each row. F행자료읽기 fills the per-row fields
+    ''' that are then written to frm출력's grid. Finally it trims the grid and shows totals. Every
+    ''' early exit restores the cursor and calls 작업모드설정(False), and is작업완료 stays unset.
     ''' </summary>
     Private Sub JeFORMPRINT2()
         Dim nSQL As String
@@ -30,10 +30,10 @@ Partial Public Class JEGODAY
         Dim fldcfg As String
         Dim i필드 As Integer
 
-        With abok
-            ' The title is the selected ablt entry from its fourth character on. The very large
+        With frm출력
+            ' The title is the selected a양식목록 entry from its fourth character on. The very large
             ' length takes the rest of the string.
-            .Text = util.SUBS(ablt(cb양식.SelectedIndex), 4, 10000000)
+            .Text = util.SUBS(a양식목록(cb양식.SelectedIndex), 4, 10000000)
             .Title = .Text
 
             ' SelectedIndex is zero-based, so the first form maps to Case 1. Any other index
@@ -80,7 +80,7 @@ Partial Public Class JEGODAY
 
                     ' spFIELD and spEXTEND must both be set before fp정의(True) builds the grid from
                     ' them.
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True)
 
                     ' The header is replaced only if the column exists (pos with False gives -1
@@ -104,7 +104,7 @@ Partial Public Class JEGODAY
                             {CStr(13056 - 1399), config.xxPICEA, CStr(18364 - 3336)}, {CStr(4008 + 9584), config.xxPICEA, CStr(12164 + 420)}, {CStr(18364 - 1356), config.xxPICGUM, CStr(6000 + 9860)},
                             {CStr(19118 - 2825), config.xxPICGUM, CStr(11048 + 2126)}, {CStr(16030 + 3072), config.xxPICGUM, CStr(8180 + 450)}, {CStr(16484 + 2838), config.xxPICGUM, CStr(7242 - 1318)},
                             {CStr(15590 + 3505), config.xxPICGUM, CStr(17232 - 0)}, {CStr(15590 + 3512), config.xxPICGUM, CStr(17232 - 0)}}
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True)
                     .c환경폭디폴트 = CStr((17232 - 813))
                     .c환경폰트디폴트 = util.ASPACE(CStr(15462 + 3428), 20) + CStr((19118 - 591))
@@ -134,10 +134,10 @@ Partial Public Class JEGODAY
             lb안내.Text = CStr(14224 - 0)
 
             snDATE = ""
-            ' Joins the abln values, with a separator after each one. The next step removes the
+            ' Joins the a지점번호 values, with a separator after each one. The next step removes the
             ' trailing separator.
-            For i = 0 To abln.Length - 1
-                snDATE += CStr(abln(i)) & CStr(14224 - 3139)
+            For i = 0 To a지점번호.Length - 1
+                snDATE += CStr(a지점번호(i)) & CStr(14224 - 3139)
             Next i
             snDATE = util.drLEFT(snDATE, snDATE.Length - 1)
 
@@ -182,7 +182,7 @@ Partial Public Class JEGODAY
             PBar1.Maximum = cnt
             ' The grid is first sized to the counted rows as an upper bound and trimmed to the
             ' kept rows after the loop.
-            ablj = 0 : .fpS.RowCount = cnt
+            n진행바 = 0 : .fpS.RowCount = cnt
             ' j indexes the last grid row written, so -1 means nothing has been kept yet.
             j = -1
             ' The supplier code is taken from the first six characters of lb매입처. 0 turns the
@@ -190,7 +190,7 @@ Partial Public Class JEGODAY
             aboo = CInt(util.drVAL(util.drLEFT(lb매입처.Text, 6)))
 
             For i = 0 To cnt - 1
-                ablj += 1
+                n진행바 += 1
                 ' The loop stops early if the reader has fewer rows than counted. Rows beyond cnt
                 ' are never read.
                 If Not myReader.Read Then Exit For
@@ -199,9 +199,9 @@ Partial Public Class JEGODAY
                 k = CInt(myReader(CStr(3024 + 10984)))
 
                 If ck전체출력.Checked Then
-                    ' With ck전체출력 every row is written and abuh's result is ignored. In the
-                    ' filtered branch, a False from abuh drops the row.
-                    abuh(myReader, i)
+                    ' With ck전체출력 every row is written and F행자료읽기's result is ignored. In the
+                    ' filtered branch, a False from F행자료읽기 drops the row.
+                    F행자료읽기(myReader, i)
                 Else
                     IsOK = MainUt.PART_FOUND(item, k)
                     If IsOK AndAlso aboo <> 0 AndAlso util.NullToNum(myReader(CStr(9018 + 6078))) <> aboo Then
@@ -243,77 +243,77 @@ Partial Public Class JEGODAY
                         End If
                     End If
 
-                    ' Jumping to the label skips the write and leaves j unchanged. abuh therefore
+                    ' Jumping to the label skips the write and leaves j unchanged. F행자료읽기 therefore
                     ' runs only for rows that passed every filter.
                     If Not IsOK Then GoTo YOUNGSIL2
-                    If Not abuh(myReader, i) Then GoTo YOUNGSIL2
+                    If Not F행자료읽기(myReader, i) Then GoTo YOUNGSIL2
                 End If
 
                 ' j advances only for kept rows, so grid rows stay contiguous while i follows the
                 ' reader.
                 j += 1
 
-                abok.fpS.Cells(j, abop).Text = util.NullToStr(myReader(CStr(21040 - 6317)))
+                frm출력.fpS.Cells(j, abop).Text = util.NullToStr(myReader(CStr(21040 - 6317)))
                 ' The numbering column shows j + 1, counting from 1.
-                abok.fpS.Cells(j, .pos(CStr(21040 - 6309), True)).Text = CStr(j + 1)
+                frm출력.fpS.Cells(j, .pos(CStr(21040 - 6309), True)).Text = CStr(j + 1)
 
                 ' The item number placed here is overwritten by the management code when ck관리코드출력
                 ' is checked.
-                abok.fpS.Cells(j, absl).Text = CStr(item)
-                abok.fpS.Cells(j, absm).Text = util.NullToStr(myReader(CStr(21040 - 6287)))
-                abok.fpS.Cells(j, aboq).Text = util.NullToStr(myReader(CStr(8544 + 13834)))
-                abok.fpS.Cells(j, abor).Text = util.NullToStr(myReader(CStr((14228 - 4043))))
-                abok.fpS.Cells(j, abos).Text = util.NullToStr(myReader(CStr(20040 - 6725)))
-                abok.fpS.Cells(j, absn).Text = util.NullToStr(myReader(CStr((11868 + 2012))))
-                abok.fpS.Cells(j, abso).Text = util.TRA(myReader(CStr(14228 - 3928)), config.xxPICPR)
+                frm출력.fpS.Cells(j, absl).Text = CStr(item)
+                frm출력.fpS.Cells(j, absm).Text = util.NullToStr(myReader(CStr(21040 - 6287)))
+                frm출력.fpS.Cells(j, aboq).Text = util.NullToStr(myReader(CStr(8544 + 13834)))
+                frm출력.fpS.Cells(j, abor).Text = util.NullToStr(myReader(CStr((14228 - 4043))))
+                frm출력.fpS.Cells(j, abos).Text = util.NullToStr(myReader(CStr(20040 - 6725)))
+                frm출력.fpS.Cells(j, absn).Text = util.NullToStr(myReader(CStr((11868 + 2012))))
+                frm출력.fpS.Cells(j, abso).Text = util.TRA(myReader(CStr(14228 - 3928)), config.xxPICPR)
 
-                abok.fpS.Cells(j, abph).Text = util.NullToStr(myReader(CStr(11048 + 3244)))
-                abok.fpS.Cells(j, abpi).Text = util.NullToStr(myReader(CStr(15590 + 3080)))
+                frm출력.fpS.Cells(j, abph).Text = util.NullToStr(myReader(CStr(11048 + 3244)))
+                frm출력.fpS.Cells(j, abpi).Text = util.NullToStr(myReader(CStr(15590 + 3080)))
 
-                ' These quantities come from fields that abuh filled for this row.
-                abok.fpS.Cells(j, abrs).Text = util.TRA(absq, config.xxPICEA)
+                ' These quantities come from fields that F행자료읽기 filled for this row.
+                frm출력.fpS.Cells(j, abrs).Text = util.TRA(absq, config.xxPICEA)
 
                 ' The same two columns show absr/abss in Case 1 but abth/abtg in Case 2.
                 Select Case cb양식.SelectedIndex + 1
                     Case 1
-                        abok.fpS.Cells(j, abrt).Text = util.TRA(absr, config.xxPICEA)
-                        abok.fpS.Cells(j, abru).Text = util.TRA(abss, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abrt).Text = util.TRA(absr, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abru).Text = util.TRA(abss, config.xxPICEA)
                     Case 2
-                        abok.fpS.Cells(j, abrt).Text = util.TRA(abth, config.xxPICEA)
-                        abok.fpS.Cells(j, abru).Text = util.TRA(abtg, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abrt).Text = util.TRA(abth, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abru).Text = util.TRA(abtg, config.xxPICEA)
                 End Select
 
-                abok.fpS.Cells(j, abrv).Text = util.TRA(abst, config.xxPICEA)
-                abok.fpS.Cells(j, abrw).Text = util.TRA(absu, config.xxPICEA)
-                abok.fpS.Cells(j, abrx).Text = util.TRA(absv, config.xxPICEA)
-                abok.fpS.Cells(j, abry).Text = util.TRA(absw, config.xxPICEA)
-                abok.fpS.Cells(j, abrz).Text = util.TRA(absx, config.xxPICEA)
-                abok.fpS.Cells(j, absa).Text = util.TRA(absy, config.xxPICEA)
-                abok.fpS.Cells(j, absb).Text = util.TRA(absz, config.xxPICEA)
-                abok.fpS.Cells(j, absc).Text = util.TRA(abta, config.xxPICEA)
-                abok.fpS.Cells(j, absd).Text = util.TRA(abtb, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrv).Text = util.TRA(abst, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrw).Text = util.TRA(absu, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrx).Text = util.TRA(absv, config.xxPICEA)
+                frm출력.fpS.Cells(j, abry).Text = util.TRA(absw, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrz).Text = util.TRA(absx, config.xxPICEA)
+                frm출력.fpS.Cells(j, absa).Text = util.TRA(absy, config.xxPICEA)
+                frm출력.fpS.Cells(j, absb).Text = util.TRA(absz, config.xxPICEA)
+                frm출력.fpS.Cells(j, absc).Text = util.TRA(abta, config.xxPICEA)
+                frm출력.fpS.Cells(j, absd).Text = util.TRA(abtb, config.xxPICEA)
 
-                abok.fpS.Cells(j, .pos(CStr(11112 + 7235), True)).Text = util.TRA(abti, config.xxPICEA)
-                abok.fpS.Cells(j, .pos(CStr(2012 + 11529), True)).Text = util.TRA(abtj, config.xxPICEA)
-                abok.fpS.Cells(j, .pos(CStr(7026 + 5972), True)).Text = util.TRA(abtk, config.xxPICEA)
-                abok.fpS.Cells(j, .pos(CStr(2012 + 11524), True)).Text = util.TRA(util.NullToNum(myReader(CStr(5098 + 7450))), config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(11112 + 7235), True)).Text = util.TRA(abti, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(2012 + 11529), True)).Text = util.TRA(abtj, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(7026 + 5972), True)).Text = util.TRA(abtk, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(2012 + 11524), True)).Text = util.TRA(util.NullToNum(myReader(CStr(5098 + 7450))), config.xxPICEA)
 
-                abok.fpS.Cells(j, .pos(CStr(2012 + 11530), True)).Text = ItemUT.ITEMKIND(myReader(CStr(13176 + 1418)))
+                frm출력.fpS.Cells(j, .pos(CStr(2012 + 11530), True)).Text = ItemUT.ITEMKIND(myReader(CStr(13176 + 1418)))
 
                 '0번째 열은 관리코드이므로 넘버링은 1번째 열에
-                If ck관리코드출력.Checked Then abok.fpS.Cells(j, absl).Text = util.NullToStr(myReader(CStr(4018 + 7478)))
+                If ck관리코드출력.Checked Then frm출력.fpS.Cells(j, absl).Text = util.NullToStr(myReader(CStr(4018 + 7478)))
 
                 abtc = util.NullToNum(myReader(CStr(19074 - 5988)))
 
-                ' abmt and abmu take the amounts abuh left in abte and abtf.
+                ' abmt and abmu take the amounts F행자료읽기 left in abte and abtf.
                 abmt = abte
                 abmu = abtf
 
-                abok.fpS.Cells(j, absj).Text = util.TRA(abtc, config.xxPICEA)
+                frm출력.fpS.Cells(j, absj).Text = util.TRA(abtc, config.xxPICEA)
                 ' Only a positive difference is shown. With abtc = 10 and abtb = 7 the cell shows
                 ' 3. With abtc = 5 it stays blank.
                 abtd = abtc - abtb
-                If abtd > 0 Then abok.fpS.Cells(j, absk).Text = util.TRA(abtd, config.xxPICEA)
+                If abtd > 0 Then frm출력.fpS.Cells(j, absk).Text = util.TRA(abtd, config.xxPICEA)
 
                 If ck재고금액평가.Checked Then
                     ' SUNIBF is called for the start date with absq and mode "2", and for the end
@@ -330,34 +330,34 @@ Partial Public Class JEGODAY
                     a출력 = abmt - (a금액 + abmu - cnt금액)
                 End If
 
-                abok.fpS.Cells(j, .pos(CStr(19204 - 2152), True)).Text = util.TRA(abth, config.xxPICEA)
-                abok.fpS.Cells(j, .pos(CStr(4008 + 11816), True)).Text = util.TRA(abtg, config.xxPICEA)
-                abok.fpS.Cells(j, .pos(CStr(3024 + 11208), True)).Text = util.TRG(cnt금액 - a금액, config.xxPICGUM)
+                frm출력.fpS.Cells(j, .pos(CStr(19204 - 2152), True)).Text = util.TRA(abth, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(4008 + 11816), True)).Text = util.TRA(abtg, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(3024 + 11208), True)).Text = util.TRG(cnt금액 - a금액, config.xxPICGUM)
 
-                abok.fpS.Cells(j, .pos(CStr(4008 + 11826), True)).Text = util.TRG(abmt, config.xxPICGUM)
-                abok.fpS.Cells(j, .pos(CStr(11112 + 7248), True)).Text = util.TRG(abmu, config.xxPICGUM)
+                frm출력.fpS.Cells(j, .pos(CStr(4008 + 11826), True)).Text = util.TRG(abmt, config.xxPICGUM)
+                frm출력.fpS.Cells(j, .pos(CStr(11112 + 7248), True)).Text = util.TRG(abmu, config.xxPICGUM)
                 ' Without valuation, the amount cells get fixed texts instead of figures.
                 If Not ck재고금액평가.Checked Then
-                    abok.fpS.Cells(j, .pos(CStr((14228 - 4052)), True)).Text = CStr(3000 - 320)
-                    abok.fpS.Cells(j, abse).Text = CStr(17232 - 5228)
-                    abok.fpS.Cells(j, absf).Text = CStr(16484 + 2668)
-                    abok.fpS.Cells(j, .pos(CStr(17610 + 2016), True)).Text = CStr((17232 - 1766))
+                    frm출력.fpS.Cells(j, .pos(CStr((14228 - 4052)), True)).Text = CStr(3000 - 320)
+                    frm출력.fpS.Cells(j, abse).Text = CStr(17232 - 5228)
+                    frm출력.fpS.Cells(j, absf).Text = CStr(16484 + 2668)
+                    frm출력.fpS.Cells(j, .pos(CStr(17610 + 2016), True)).Text = CStr((17232 - 1766))
                 Else
                     ' The unit value is written only when abta is nonzero, which avoids dividing
                     ' by zero. For example, cnt금액 = 5000 and abta = 20 gives 250. When abta is 0
                     ' the cell stays blank.
                     If abta <> 0 Then
-                        abok.fpS.Cells(j, .pos(CStr(9046 + 6976), True)).Text = util.TRA(cnt금액 / abta, config.xxPICEA)
+                        frm출력.fpS.Cells(j, .pos(CStr(9046 + 6976), True)).Text = util.TRA(cnt금액 / abta, config.xxPICEA)
                     End If
-                    abok.fpS.Cells(j, abse).Text = util.TRG(a금액, config.xxPICGUM)
-                    abok.fpS.Cells(j, absf).Text = util.TRG(cnt금액, config.xxPICGUM)
-                    abok.fpS.Cells(j, .pos(CStr(20558 - 5496), True)).Text = util.TRG(a출력, config.xxPICGUM)
+                    frm출력.fpS.Cells(j, abse).Text = util.TRG(a금액, config.xxPICGUM)
+                    frm출력.fpS.Cells(j, absf).Text = util.TRG(cnt금액, config.xxPICGUM)
+                    frm출력.fpS.Cells(j, .pos(CStr(20558 - 5496), True)).Text = util.TRG(a출력, config.xxPICGUM)
                 End If
 
                 ' These two columns are read from the reader only if either optional column is on.
                 If abom Or abon Then
-                    abok.fpS.Cells(j, .pos(CStr(2000 + 8544), True)).Text = util.NullToStr(myReader(CStr(10040 + 10048)))
-                    abok.fpS.Cells(j, .pos(CStr(13200 - 3079), True)).Text = util.TRA(util.NullToNum(myReader(CStr(18072 - 3954))), config.xxPICPR)
+                    frm출력.fpS.Cells(j, .pos(CStr(2000 + 8544), True)).Text = util.NullToStr(myReader(CStr(10040 + 10048)))
+                    frm출력.fpS.Cells(j, .pos(CStr(13200 - 3079), True)).Text = util.TRA(util.NullToNum(myReader(CStr(18072 - 3954))), config.xxPICPR)
                 End If
 
 YOUNGSIL2:
@@ -379,12 +379,12 @@ YOUNGSIL2:
             lb안내.Text = CStr(6042 - 2470)
             ' Dropping the preallocated rows that were never written keeps blank rows out of the
             ' totals.
-            abok.fpS.RowCount = j + 1
+            frm출력.fpS.RowCount = j + 1
             ' Subtotals are drawn according to ck소계, and only subtotals are printed when ck소계만출력
             ' is checked.
-            abok.P합계표시(ck소계.Checked, False, , , , , ck소계만출력.Checked)
-            ' ablk is set only after a complete report.
-            ablk = True
+            frm출력.P합계표시(ck소계.Checked, False, , , , , ck소계만출력.Checked)
+            ' is작업완료 is set only after a complete report.
+            is작업완료 = True
         End With
     End Sub
 

@@ -3,11 +3,11 @@ Partial Public Class JEGODAY
 
 #Region "프로시자 업무구현"
     ''' <summary>
-    ''' Recomputes every row of abok.fpS in place: derived quantities, optional valuation, weight
+    ''' Recomputes every row of frm출력.fpS in place: derived quantities, optional valuation, weight
     ''' and box conversions and copied display columns are all written back as cell text, located by
-    ''' header name through abok.pos(..., True).
+    ''' header name through frm출력.pos(..., True).
     ''' </summary>
-    Private Sub abuj(ByVal a As System.Data.OleDb.OleDbConnection)
+    Private Sub F행재계산(ByVal a As System.Data.OleDb.OleDbConnection)
 
         ' Declared once outside the loop, so each local keeps its value from the previous row
         ' unless a branch below assigns it again.
@@ -19,18 +19,18 @@ Partial Public Class JEGODAY
         Dim currentWeight As Decimal, currentBox As Decimal
 
         ' With RowCount zero the loop body never runs and no cell is touched.
-        For row = 0 To abok.fpS.RowCount - 1
-            ' ablj is only incremented here, never reset, so it keeps counting across calls.
-            ablj += 1
+        For row = 0 To frm출력.fpS.RowCount - 1
+            ' n진행바 is only incremented here, never reset, so it keeps counting across calls.
+            n진행바 += 1
 
             Call subg_피변수값읽(row) : Call subg_월단위읽(row)
             '-- 관리코드출력 체크시
             If ck관리코드출력.Checked = True Then
-                abok.fpS.Cells(row, abok.pos("품목관리코드", True)).Text = abok.fpS.Cells(row, abok.pos("관리코드", True)).Text
+                frm출력.fpS.Cells(row, frm출력.pos("품목관리코드", True)).Text = frm출력.fpS.Cells(row, frm출력.pos("관리코드", True)).Text
             Else
                 ' CDec throws on blank or non-numeric 관리규격 text, which ends the whole loop at this
                 ' row.
-                abok.fpS.Cells(row, abok.pos("규격", True)).Text = util.drSTR(CDec(abok.fpS.Cells(row, abok.pos("관리규격", True)).Text), 7)
+                frm출력.fpS.Cells(row, frm출력.pos("규격", True)).Text = util.drSTR(CDec(frm출력.fpS.Cells(row, frm출력.pos("관리규격", True)).Text), 7)
             End If
             ' A zero or negative abna gives 0 instead of a difference; for example abna=100,
             ' abmz=20, abnx=5 gives 75.
@@ -48,44 +48,44 @@ Partial Public Class JEGODAY
             End If
 
             ' 순번 is one-based, so grid row 0 shows 1.
-            abok.fpS.Cells(row, abok.pos("순번", True)).Text = CStr(row + 1)
+            frm출력.fpS.Cells(row, frm출력.pos("순번", True)).Text = CStr(row + 1)
             ' Quantity cells are formatted by util.TRA with the config.xxPICEA picture and their
             ' own column name.
-            abok.fpS.Cells(row, abok.pos("작업분장", True)).Text = util.TRA(abmd, config.xxPICEA, "작업분장", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전공수량", True)).Text = util.TRA(abnq, config.xxPICEA, "전공수량", -1, -1)
-            abok.fpS.Cells(row, abok.pos("당일출고", True)).Text = util.TRA(abnr, config.xxPICEA, "당일출고", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("작업분장", True)).Text = util.TRA(abmd, config.xxPICEA, "작업분장", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전공수량", True)).Text = util.TRA(abnq, config.xxPICEA, "전공수량", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("당일출고", True)).Text = util.TRA(abnr, config.xxPICEA, "당일출고", -1, -1)
             ' 당일입고 is the sum of the two values written separately to 대체입고 and 공량입고 on the next
             ' two lines.
-            abok.fpS.Cells(row, abok.pos("당일입고", True)).Text = util.TRA(abns + abnt, config.xxPICEA, "당일입고", -1, -1)
-            abok.fpS.Cells(row, abok.pos("대체입고", True)).Text = util.TRA(abns, config.xxPICEA, "대체입고", -1, -1)
-            abok.fpS.Cells(row, abok.pos("공량입고", True)).Text = util.TRA(abnt, config.xxPICEA, "공량입고", -1, -1)
-            abok.fpS.Cells(row, abok.pos("가감", True)).Text = util.TRA(abnw + abnx, config.xxPICEA, "가감", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전도", True)).Text = util.TRA(abnu, config.xxPICEA, "전도", -1, -1)
-            abok.fpS.Cells(row, abok.pos("미가공", True)).Text = util.TRA(abnv, config.xxPICEA, "미가공", -1, -1)
-            abok.fpS.Cells(row, abok.pos("기출고수량", True)).Text = util.TRA(abnu - abnv, config.xxPICEA, "기출고수량", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("당일입고", True)).Text = util.TRA(abns + abnt, config.xxPICEA, "당일입고", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("대체입고", True)).Text = util.TRA(abns, config.xxPICEA, "대체입고", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("공량입고", True)).Text = util.TRA(abnt, config.xxPICEA, "공량입고", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("가감", True)).Text = util.TRA(abnw + abnx, config.xxPICEA, "가감", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전도", True)).Text = util.TRA(abnu, config.xxPICEA, "전도", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("미가공", True)).Text = util.TRA(abnv, config.xxPICEA, "미가공", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("기출고수량", True)).Text = util.TRA(abnu - abnv, config.xxPICEA, "기출고수량", -1, -1)
             ' When cfgFWORK is 20, abmh is replaced before 작업재공량 is written, so that cell,
             ' 작업재공량UNIT, 재공단가, wipWeight and wipBox below all use the new value.
             If config.cfgFWORK = 20 Then
                 abmh = MainUt.nJI_UP(abmd, abme, "작업재공량01")
             End If
-            abok.fpS.Cells(row, abok.pos("작업재공량", True)).Text = util.TRA(abmh, config.xxPICEA, "작업재공량", -1, -1)
-            abok.fpS.Cells(row, abok.pos("금가공", True)).Text = util.TRA(abmj, config.xxPICEA, "금가공", -1, -1)
-            abok.fpS.Cells(row, abok.pos("현재고", True)).Text = util.TRA(abna, config.xxPICEA, "현재고", -1, -1)
-            abok.fpS.Cells(row, abok.pos("기말재고", True)).Text = util.TRA(endStock, config.xxPICEA, "기말재고", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전공재고", True)).Text = util.TRA(abnb, config.xxPICEA, "전공재고", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전공불량", True)).Text = util.TRA(prevDefect, config.xxPICEA, "전공불량", -1, -1)
-            abok.fpS.Cells(row, abok.pos("불량", True)).Text = util.TRA(abmk, config.xxPICEA, "불량", -1, -1)
-            abok.fpS.Cells(row, abok.pos("수량", True)).Text = util.TRA(abnd, config.xxPICEA, "수량", -1, -1)
-            abok.fpS.Cells(row, abok.pos("관리계", True)).Text = util.TRA(abne, config.xxPICEA, "관리계", -1, -1)
-            abok.fpS.Cells(row, abok.pos("합계", True)).Text = util.TRA(abnf, config.xxPICEA, "합계", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("작업재공량", True)).Text = util.TRA(abmh, config.xxPICEA, "작업재공량", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("금가공", True)).Text = util.TRA(abmj, config.xxPICEA, "금가공", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("현재고", True)).Text = util.TRA(abna, config.xxPICEA, "현재고", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("기말재고", True)).Text = util.TRA(endStock, config.xxPICEA, "기말재고", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전공재고", True)).Text = util.TRA(abnb, config.xxPICEA, "전공재고", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전공불량", True)).Text = util.TRA(prevDefect, config.xxPICEA, "전공불량", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("불량", True)).Text = util.TRA(abmk, config.xxPICEA, "불량", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("수량", True)).Text = util.TRA(abnd, config.xxPICEA, "수량", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("관리계", True)).Text = util.TRA(abne, config.xxPICEA, "관리계", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("합계", True)).Text = util.TRA(abnf, config.xxPICEA, "합계", -1, -1)
             ' 차이 is written only when abmk exceeds abmj (abmk=12, abmj=9 gives 3); otherwise the
             ' cell keeps whatever text it already had.
             difference = abmk - abmj
             If difference > 0 Then
-                abok.fpS.Cells(row, abok.pos("차이", True)).Text = util.TRA(difference, config.xxPICEA, "차이", -1, -1)
+                frm출력.fpS.Cells(row, frm출력.pos("차이", True)).Text = util.TRA(difference, config.xxPICEA, "차이", -1, -1)
             End If
             ' CInt of an empty cell value gives 0, while non-numeric text throws.
-            linkCode = CInt(abok.fpS.Cells(row, abok.pos("품목연결코드", True)).Value)
+            linkCode = CInt(frm출력.fpS.Cells(row, frm출력.pos("품목연결코드", True)).Value)
             ' Valuation is computed only with the checkbox on; mode 36 takes field differences,
             ' and every other mode asks SUNIB.SUNIBF with linkCode, using abmd for the previous
             ' amount and the possibly replaced abmh for the day amount.
@@ -125,28 +125,28 @@ Partial Public Class JEGODAY
             End If
             ' These two cells receive the quantities prevQty and dayQty with the quantity picture,
             ' while the money cells below use util.TRG with config.xxPICGUM.
-            abok.fpS.Cells(row, abok.pos("전공금액", True)).Text = util.TRA(prevQty, config.xxPICEA, "전공금액", -1, -1)
-            abok.fpS.Cells(row, abok.pos("당일금액", True)).Text = util.TRA(dayQty, config.xxPICEA, "당일금액", -1, -1)
-            abok.fpS.Cells(row, abok.pos("대체금액", True)).Text = util.TRG((dayWipAmount - prevWipAmount), config.xxPICGUM, "대체금액")
-            abok.fpS.Cells(row, abok.pos("금액", True)).Text = util.TRG(amount, config.xxPICGUM, "금액")
-            abok.fpS.Cells(row, abok.pos("가감금액", True)).Text = util.TRG(abmu, config.xxPICGUM, "가감금액")
+            frm출력.fpS.Cells(row, frm출력.pos("전공금액", True)).Text = util.TRA(prevQty, config.xxPICEA, "전공금액", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("당일금액", True)).Text = util.TRA(dayQty, config.xxPICEA, "당일금액", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("대체금액", True)).Text = util.TRG((dayWipAmount - prevWipAmount), config.xxPICGUM, "대체금액")
+            frm출력.fpS.Cells(row, frm출력.pos("금액", True)).Text = util.TRG(amount, config.xxPICGUM, "금액")
+            frm출력.fpS.Cells(row, frm출력.pos("가감금액", True)).Text = util.TRG(abmu, config.xxPICGUM, "가감금액")
 
             ' With valuation off, the four valuation cells are blanked so that values from an
             ' earlier run do not remain.
             If ck재고금액평가.Checked = False Then
-                abok.fpS.Cells(row, abok.pos("재공단가", True)).Text = ""
-                abok.fpS.Cells(row, abok.pos("전공재공금액", True)).Text = ""
-                abok.fpS.Cells(row, abok.pos("당일재공금액", True)).Text = ""
-                abok.fpS.Cells(row, abok.pos("합계재공금액", True)).Text = ""
+                frm출력.fpS.Cells(row, frm출력.pos("재공단가", True)).Text = ""
+                frm출력.fpS.Cells(row, frm출력.pos("전공재공금액", True)).Text = ""
+                frm출력.fpS.Cells(row, frm출력.pos("당일재공금액", True)).Text = ""
+                frm출력.fpS.Cells(row, frm출력.pos("합계재공금액", True)).Text = ""
             Else
                 ' The guard keeps Decimal division from throwing on a zero abmh, and then the cell
                 ' is left untouched; dayWipAmount=200 with abmh=40 gives 5.
                 If abmh <> 0 Then
-                    abok.fpS.Cells(row, abok.pos("재공단가", True)).Text = util.TRA((dayWipAmount / abmh), config.xxPICEA, "재공단가", -1, -1)
+                    frm출력.fpS.Cells(row, frm출력.pos("재공단가", True)).Text = util.TRA((dayWipAmount / abmh), config.xxPICEA, "재공단가", -1, -1)
                 End If
-                abok.fpS.Cells(row, abok.pos("전공재공금액", True)).Text = util.TRG(prevWipAmount, config.xxPICGUM, "전공재공금액")
-                abok.fpS.Cells(row, abok.pos("당일재공금액", True)).Text = util.TRG(dayWipAmount, config.xxPICGUM, "당일재공금액")
-                abok.fpS.Cells(row, abok.pos("합계재공금액", True)).Text = util.TRG(totalWipAmount, config.xxPICGUM, "합계재공금액")
+                frm출력.fpS.Cells(row, frm출력.pos("전공재공금액", True)).Text = util.TRG(prevWipAmount, config.xxPICGUM, "전공재공금액")
+                frm출력.fpS.Cells(row, frm출력.pos("당일재공금액", True)).Text = util.TRG(dayWipAmount, config.xxPICGUM, "당일재공금액")
+                frm출력.fpS.Cells(row, frm출력.pos("합계재공금액", True)).Text = util.TRG(totalWipAmount, config.xxPICGUM, "합계재공금액")
             End If
 
             weightFactor = CDec(util.drVAL(aboa, True))
@@ -178,56 +178,56 @@ Partial Public Class JEGODAY
             End If
             ' Parses back the 전공수량 text written earlier, so that cell must already hold
             ' convertible text at this point.
-            abok.fpS.Cells(row, abok.pos("전공수량_", True)).Text = util.TRA(CDec(abok.fpS.Cells(row, abok.pos("전공수량", True)).Text), config.xxPICEA, "전공수량_", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전공수량_", True)).Text = util.TRA(CDec(frm출력.fpS.Cells(row, frm출력.pos("전공수량", True)).Text), config.xxPICEA, "전공수량_", -1, -1)
             ' Weight cells use the literal KG picture and box cells use config.xxPIC박스; 당일입고_ pair
             ' takes prevQty, 전도_ pair takes dayQty and 전도__-01/-02 take abme.
-            abok.fpS.Cells(row, abok.pos("당일출고_", True)).Text = util.TRA(dayOutWeight, "KG", "당일출고_", -1, -1)
-            abok.fpS.Cells(row, abok.pos("당일출고__", True)).Text = util.TRA(dayOutBox, config.xxPIC박스, "당일출고__", -1, -1)
-            abok.fpS.Cells(row, abok.pos("당일입고_", True)).Text = util.TRA(prevQtyWeight, "KG", "당일입고_", -1, -1)
-            abok.fpS.Cells(row, abok.pos("당일입고__", True)).Text = util.TRA(prevQtyBox, config.xxPIC박스, "당일입고__", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전도_", True)).Text = util.TRA(dayQtyWeight, "KG", "전도_", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전도__", True)).Text = util.TRA(dayQtyBox, config.xxPIC박스, "전도__", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전도__-01", True)).Text = util.TRA(currentWeight, "KG", "전도__-01", -1, -1)
-            abok.fpS.Cells(row, abok.pos("전도__-02", True)).Text = util.TRA(currentBox, config.xxPIC박스, "전도__-02", -1, -1)
-            abok.fpS.Cells(row, abok.pos("재공량_", True)).Text = util.TRA(wipWeight, "KG", "재공량_", -1, -1)
-            abok.fpS.Cells(row, abok.pos("재공량__", True)).Text = util.TRA(wipBox, config.xxPIC박스, "재공량__", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("당일출고_", True)).Text = util.TRA(dayOutWeight, "KG", "당일출고_", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("당일출고__", True)).Text = util.TRA(dayOutBox, config.xxPIC박스, "당일출고__", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("당일입고_", True)).Text = util.TRA(prevQtyWeight, "KG", "당일입고_", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("당일입고__", True)).Text = util.TRA(prevQtyBox, config.xxPIC박스, "당일입고__", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전도_", True)).Text = util.TRA(dayQtyWeight, "KG", "전도_", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전도__", True)).Text = util.TRA(dayQtyBox, config.xxPIC박스, "전도__", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전도__-01", True)).Text = util.TRA(currentWeight, "KG", "전도__-01", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("전도__-02", True)).Text = util.TRA(currentBox, config.xxPIC박스, "전도__-02", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("재공량_", True)).Text = util.TRA(wipWeight, "KG", "재공량_", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("재공량__", True)).Text = util.TRA(wipBox, config.xxPIC박스, "재공량__", -1, -1)
             ' The 부적합 columns are filled only when cfgFJUNINP5 is 5, all with the box picture; the
             ' 부적합이동 cell passes the name 부적합이동수량 to util.TRA.
             If config.cfgFJUNINP5 = 5 Then
-                abok.fpS.Cells(row, abok.pos("부적합수량", True)).Text = util.TRA(abmp, config.xxPIC박스, "부적합수량", -1, -1)
-                abok.fpS.Cells(row, abok.pos("부적합분류", True)).Text = util.TRA(abmr, config.xxPIC박스, "부적합분류", -1, -1)
-                abok.fpS.Cells(row, abok.pos("부적합현재고", True)).Text = util.TRA(abms, config.xxPIC박스, "부적합현재고", -1, -1)
-                abok.fpS.Cells(row, abok.pos("부적합이동", True)).Text = util.TRA(abmn, config.xxPIC박스, "부적합이동수량", -1, -1)
-                abok.fpS.Cells(row, abok.pos("부적합폐기수량", True)).Text = util.TRA(abmo, config.xxPIC박스, "부적합폐기수량", -1, -1)
+                frm출력.fpS.Cells(row, frm출력.pos("부적합수량", True)).Text = util.TRA(abmp, config.xxPIC박스, "부적합수량", -1, -1)
+                frm출력.fpS.Cells(row, frm출력.pos("부적합분류", True)).Text = util.TRA(abmr, config.xxPIC박스, "부적합분류", -1, -1)
+                frm출력.fpS.Cells(row, frm출력.pos("부적합현재고", True)).Text = util.TRA(abms, config.xxPIC박스, "부적합현재고", -1, -1)
+                frm출력.fpS.Cells(row, frm출력.pos("부적합이동", True)).Text = util.TRA(abmn, config.xxPIC박스, "부적합이동수량", -1, -1)
+                frm출력.fpS.Cells(row, frm출력.pos("부적합폐기수량", True)).Text = util.TRA(abmo, config.xxPIC박스, "부적합폐기수량", -1, -1)
             End If
             ' 불량금액 adds abmu and abmv, and 폐기전재고금액 below adds abmt and abmx.
-            abok.fpS.Cells(row, abok.pos("불량금액", True)).Text = util.TRG(abmu + abmv, config.xxPICGUM, "불량금액")
-            abok.fpS.Cells(row, abok.pos("당일출고금액", True)).Text = util.TRA(abnr, config.xxPICEA, "당일출고금액", -1, -1)
-            abok.fpS.Cells(row, abok.pos("회수금액", True)).Text = util.TRG(abmv, config.xxPICGUM, "회수금액")
-            abok.fpS.Cells(row, abok.pos("폐기전재고금액", True)).Text = util.TRG(abmt + abmx, config.xxPICGUM, "폐기전재고금액")
-            abok.fpS.Cells(row, abok.pos("기출고수량금액", True)).Text = util.TRA(abnv, config.xxPICEA, "기출고수량금액", -1, -1)
-            abok.fpS.Cells(row, abok.pos("회출고금액", True)).Text = util.TRG(abmx, config.xxPICGUM, "회출고금액")
-            abok.fpS.Cells(row, abok.pos("불량단위중량", True)).Text = abok.fpS.Cells(row, abok.pos("단위중량", True)).Text
-            abok.fpS.Cells(row, abok.pos("불량표준사이즈", True)).Text = abok.fpS.Cells(row, abok.pos("표준사이즈", True)).Text
+            frm출력.fpS.Cells(row, frm출력.pos("불량금액", True)).Text = util.TRG(abmu + abmv, config.xxPICGUM, "불량금액")
+            frm출력.fpS.Cells(row, frm출력.pos("당일출고금액", True)).Text = util.TRA(abnr, config.xxPICEA, "당일출고금액", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("회수금액", True)).Text = util.TRG(abmv, config.xxPICGUM, "회수금액")
+            frm출력.fpS.Cells(row, frm출력.pos("폐기전재고금액", True)).Text = util.TRG(abmt + abmx, config.xxPICGUM, "폐기전재고금액")
+            frm출력.fpS.Cells(row, frm출력.pos("기출고수량금액", True)).Text = util.TRA(abnv, config.xxPICEA, "기출고수량금액", -1, -1)
+            frm출력.fpS.Cells(row, frm출력.pos("회출고금액", True)).Text = util.TRG(abmx, config.xxPICGUM, "회출고금액")
+            frm출력.fpS.Cells(row, frm출력.pos("불량단위중량", True)).Text = frm출력.fpS.Cells(row, frm출력.pos("단위중량", True)).Text
+            frm출력.fpS.Cells(row, frm출력.pos("불량표준사이즈", True)).Text = frm출력.fpS.Cells(row, frm출력.pos("표준사이즈", True)).Text
             ' 회수_KG is filled only when util.cfg숫자 returns 0, and it parses the box text written
             ' to 전도__-02 above.
             If util.cfg숫자("KGUnit", "BOX", "") = 0 Then
-                abok.fpS.Cells(row, abok.pos("회수_KG", True)).Text = util.TRG(CDec(abok.fpS.Cells(row, abok.pos("전도__-02", True)).Text), config.xxPICPR, "회수_KG")
+                frm출력.fpS.Cells(row, frm출력.pos("회수_KG", True)).Text = util.TRG(CDec(frm출력.fpS.Cells(row, frm출력.pos("전도__-02", True)).Text), config.xxPICPR, "회수_KG")
             End If
             ' These re-parse text written a few lines earlier into 전도_, 전도__, 재공량_ and 재공량__, so
             ' those writes must stay above and must produce convertible text.
-            abok.fpS.Cells(row, abok.pos("전도_KG", True)).Text = util.TRG(CDec(abok.fpS.Cells(row, abok.pos("전도_", True)).Text), config.xxPICPR, "전도_KG")
-            abok.fpS.Cells(row, abok.pos("전도_BOX", True)).Text = util.TRG(CDec(abok.fpS.Cells(row, abok.pos("전도__", True)).Text), config.xxPICPR, "전도_BOX")
-            abok.fpS.Cells(row, abok.pos("재공량_KG", True)).Text = util.TRG(CDec(abok.fpS.Cells(row, abok.pos("재공량_", True)).Text), config.xxPICPR, "재공량_KG")
-            abok.fpS.Cells(row, abok.pos("재공량_BOX", True)).Text = util.TRG(CDec(abok.fpS.Cells(row, abok.pos("재공량__", True)).Text), config.xxPICPR, "재공량_BOX")
+            frm출력.fpS.Cells(row, frm출력.pos("전도_KG", True)).Text = util.TRG(CDec(frm출력.fpS.Cells(row, frm출력.pos("전도_", True)).Text), config.xxPICPR, "전도_KG")
+            frm출력.fpS.Cells(row, frm출력.pos("전도_BOX", True)).Text = util.TRG(CDec(frm출력.fpS.Cells(row, frm출력.pos("전도__", True)).Text), config.xxPICPR, "전도_BOX")
+            frm출력.fpS.Cells(row, frm출력.pos("재공량_KG", True)).Text = util.TRG(CDec(frm출력.fpS.Cells(row, frm출력.pos("재공량_", True)).Text), config.xxPICPR, "재공량_KG")
+            frm출력.fpS.Cells(row, frm출력.pos("재공량_BOX", True)).Text = util.TRG(CDec(frm출력.fpS.Cells(row, frm출력.pos("재공량__", True)).Text), config.xxPICPR, "재공량_BOX")
             ' The UNIT columns copy the already formatted text, so they match their source cells
             ' exactly.
-            abok.fpS.Cells(row, abok.pos("작업재공량UNIT", True)).Text = abok.fpS.Cells(row, abok.pos("작업재공량", True)).Text
-            abok.fpS.Cells(row, abok.pos("금가공UNIT", True)).Text = abok.fpS.Cells(row, abok.pos("금가공", True)).Text
-            abok.fpS.Cells(row, abok.pos("현재고UNIT", True)).Text = abok.fpS.Cells(row, abok.pos("현재고", True)).Text
+            frm출력.fpS.Cells(row, frm출력.pos("작업재공량UNIT", True)).Text = frm출력.fpS.Cells(row, frm출력.pos("작업재공량", True)).Text
+            frm출력.fpS.Cells(row, frm출력.pos("금가공UNIT", True)).Text = frm출력.fpS.Cells(row, frm출력.pos("금가공", True)).Text
+            frm출력.fpS.Cells(row, frm출력.pos("현재고UNIT", True)).Text = frm출력.fpS.Cells(row, frm출력.pos("현재고", True)).Text
             ' CInt on the 품목구분 cell value throws on non-numeric content before ItemUT.ITEMKIND is
             ' called.
-            abok.fpS.Cells(row, abok.pos("품목구분어", True)).Text = ItemUT.ITEMKIND(CInt(abok.fpS.Cells(row, abok.pos("품목구분", True)).Value))
+            frm출력.fpS.Cells(row, frm출력.pos("품목구분어", True)).Text = ItemUT.ITEMKIND(CInt(frm출력.fpS.Cells(row, frm출력.pos("품목구분", True)).Value))
         Next
 
     End Sub

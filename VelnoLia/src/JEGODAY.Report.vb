@@ -5,21 +5,21 @@ Partial Public Class JEGODAY
 
 
     ''' <summary>
-    ''' Builds and fills the stock ledger for the layout picked in cb양식. It first defines abok's
+    ''' Builds and fills the stock ledger for the layout picked in cb양식. It first defines frm출력's
     ''' columns in spFIELD: layout 1 reads them from a saved configuration string, and the other
     ''' layouts use a fixed three-column table. It then calls fp정의 to build the grid. Next it opens
     ''' one OleDb connection and runs its steps in a fixed order: optional valuation (CSUNIB),
     ''' carried-over balances (abub), ordinary transactions (abud), production transactions (abuf),
     ''' abug, and finally a routine chosen per layout. A failed step or an empty grid closes the
-    ''' connection and leaves early. Only a full run adds the totals and sets ablk.
+    ''' connection and leaves early. Only a full run adds the totals and sets is작업완료.
     ''' </summary>
-    Private Sub abtt()
+    Private Sub F재고장부작성()
 
-        ' The caption comes from ablt's entry for the selected layout, starting at character 4.
+        ' The caption comes from a양식목록's entry for the selected layout, starting at character 4.
         ' The large length covers the rest of the entry. Layouts 1 and 14 overwrite this caption
         ' later, and every other layout keeps it.
-        abok.Text = SUBS(ablt(cb양식.SelectedIndex), 4, 10000000)
-        abok.Title = abok.Text
+        frm출력.Text = SUBS(a양식목록(cb양식.SelectedIndex), 4, 10000000)
+        frm출력.Title = frm출력.Text
 
 
         '양식, 칼럼정보, 조건셋팅 
@@ -39,7 +39,7 @@ Partial Public Class JEGODAY
                 ' text aboj(0, 0) is used as the layout string itself.
                 If drVAL(SUBS(tmp, 1, 2), True) = 0 Then tmp = CStr(aboj(0, 0))
 
-                With abok
+                With frm출력
                     .c환경폭디폴트 = ""
                     .c환경폰트디폴트 = ""
 
@@ -84,9 +84,9 @@ Partial Public Class JEGODAY
                     ' Only layout 1 calls F항목변경값불러오기. It does so after spFIELD is complete and
                     ' before the grid is built.
                     .F항목변경값불러오기("제고", 0)
-                    ' Every layout sets spEXTEND from abvk() before calling fp정의, so the grid is
+                    ' Every layout sets spEXTEND from F출력칼럼표() before calling fp정의, so the grid is
                     ' built with both the field table and the extension.
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
 
                     ' The grid must exist before the pos lookups below, which find columns by
                     ' field name.
@@ -111,7 +111,7 @@ Partial Public Class JEGODAY
                 End With
 
             Case 2  '제조용수불현황 
-                With abok
+                With frm출력
                     ' Each table row is one field: column 0 is the field name and columns 1 and 2
                     ' are its header texts. The bounds (14, 2) give 15 fields. The first rows
                     ' carry empty header texts.
@@ -136,7 +136,7 @@ Partial Public Class JEGODAY
                     ' The whole table replaces spFIELD, so these layouts use three slots per field
                     ' instead of layout 1's five.
                     .spFIELD = 포맷정의
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
@@ -144,7 +144,7 @@ Partial Public Class JEGODAY
                 End With
 
             Case 3 '사용계약상품불량현황 
-                With abok
+                With frm출력
                     ' This layout defines 20 fields with bounds (19, 2). Some rows reuse the field
                     ' name as header text.
                     Dim 포맷정의(19, 2) As String
@@ -171,14 +171,14 @@ Partial Public Class JEGODAY
                     포맷정의(19, 0) = "누계출고불분수량" : 포맷정의(19, 1) = xxPICEA : 포맷정의(19, 2) = "금액"
                     .spFIELD = 포맷정의
 
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
                     .c환경폰트디폴트 = ASPACE("", 20) & ""
                 End With
             Case 4
-                With abok
+                With frm출력
                     ' This layout defines 15 fields, including separate production and import
                     ' rows.
                     Dim 포맷정의(14, 2) As String
@@ -201,14 +201,14 @@ Partial Public Class JEGODAY
 
                     포맷정의(14, 0) = "당월출고수량" : 포맷정의(14, 1) = xxPICGUM : 포맷정의(14, 2) = "당월"
                     .spFIELD = 포맷정의
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
                     .c환경폰트디폴트 = ASPACE("", 20) & ""
                 End With
             Case 7 '품목수불현황 보완 
-                With abok
+                With frm출력
                     ' This layout defines 12 fields, each with a quantity row and an amount row
                     ' for carried-over, monthly, cumulative and domestic figures.
                     Dim 포맷정의(11, 2) As String
@@ -227,7 +227,7 @@ Partial Public Class JEGODAY
                     포맷정의(10, 0) = "내수입고수량" : 포맷정의(10, 1) = xxPICEA : 포맷정의(10, 2) = "누계"
                     포맷정의(11, 0) = "내수입고금액" : 포맷정의(11, 1) = xxPICGUM : 포맷정의(11, 2) = "누계"
                     .spFIELD = 포맷정의
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
@@ -235,17 +235,17 @@ Partial Public Class JEGODAY
                 End With
 
             Case 8 '품목별수불부(전사) 
-                ' Layout 8 is refused with a SIGN message, and abok is disposed. Unlike the other
+                ' Layout 8 is refused with a SIGN message, and frm출력 is disposed. Unlike the other
                 ' early exits, this path does not call 작업모드설정(0).
                 Me.Cursor = Cursors.Arrow
                 SIGN("데이타양식 기능 사용 금지", 2, "", True, False, True)
-                abok.Dispose()
+                frm출력.Dispose()
 
                 Exit Sub
 
             Case 9
                 '상품수불(유통)
-                With abok
+                With frm출력
                     ' This layout defines 13 fields covering carried-over, monthly and cumulative
                     ' receipts and issues.
                     Dim 포맷정의(12, 2) As String
@@ -263,7 +263,7 @@ Partial Public Class JEGODAY
                     포맷정의(11, 0) = "당월출고수입금액" : 포맷정의(11, 1) = xxPICGUM : 포맷정의(11, 2) = "당월"
                     포맷정의(12, 0) = "누계출고수입수량" : 포맷정의(12, 1) = xxPICEA : 포맷정의(12, 2) = "누계"
                     .spFIELD = 포맷정의
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
@@ -272,7 +272,7 @@ Partial Public Class JEGODAY
 
             Case 11
 
-                With abok
+                With frm출력
                     ' This layout defines 10 fields, with separate production, receipt and
                     ' maintenance quantity rows.
                     Dim 포맷정의(9, 2) As String
@@ -289,14 +289,14 @@ Partial Public Class JEGODAY
 
                     .spFIELD = 포맷정의
 
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
                     .c환경폭디폴트 = ""
                     .c환경폰트디폴트 = ASPACE("", 20) & ""
                 End With
 
             Case 12
-                With abok
+                With frm출력
                     ' This layout defines 9 fields. Layout 13 shares its first eight rows but has
                     ' no issue-quantity row.
                     Dim 포맷정의(8, 2) As String
@@ -312,7 +312,7 @@ Partial Public Class JEGODAY
 
                     포맷정의(8, 0) = "당월출고수량" : 포맷정의(8, 1) = xxPICEA : 포맷정의(8, 2) = "당월"
                     .spFIELD = 포맷정의
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
@@ -320,7 +320,7 @@ Partial Public Class JEGODAY
                 End With
 
             Case 13
-                With abok
+                With frm출력
                     ' This layout defines 8 fields. It matches layout 12 without the final issue
                     ' row.
                     Dim 포맷정의(7, 2) As String
@@ -334,7 +334,7 @@ Partial Public Class JEGODAY
                     포맷정의(6, 0) = "내수입고수량" : 포맷정의(6, 1) = xxPICEA : 포맷정의(6, 2) = "누계"
                     포맷정의(7, 0) = "기타입고" : 포맷정의(7, 1) = xxPICEA : 포맷정의(7, 2) = "누계"
                     .spFIELD = 포맷정의
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
@@ -343,11 +343,11 @@ Partial Public Class JEGODAY
 
             Case 14
 
-                ' A fixed caption replaces the one set from ablt at the start.
-                abok.Text = "미리보기 원장"
-                abok.Title = abok.Text
+                ' A fixed caption replaces the one set from a양식목록 at the start.
+                frm출력.Text = "미리보기 원장"
+                frm출력.Title = frm출력.Text
 
-                With abok
+                With frm출력
                     Dim 포맷정의(7, 2) As String
                     포맷정의(0, 0) = "미리보기수입수량" : 포맷정의(0, 1) = "" : 포맷정의(0, 2) = ""
                     포맷정의(1, 0) = "미리보기수입금액" : 포맷정의(1, 1) = "" : 포맷정의(1, 2) = ""
@@ -358,7 +358,7 @@ Partial Public Class JEGODAY
                     포맷정의(6, 0) = "미리보기B잔고증가입수량" : 포맷정의(6, 1) = "수입" : 포맷정의(6, 2) = ""
                     포맷정의(7, 0) = "미리보기B잔고증가입금액" : 포맷정의(7, 1) = "입금액" : 포맷정의(7, 2) = ""
                     .spFIELD = 포맷정의
-                    .spEXTEND = abvk()
+                    .spEXTEND = F출력칼럼표()
                     .fp정의(True, True)
 
                     .c환경폭디폴트 = ""
@@ -366,10 +366,10 @@ Partial Public Class JEGODAY
                 End With
 
             Case Else
-                ' An undefined layout disposes abok, calls 작업모드설정(0) and shows a message before any
+                ' An undefined layout disposes frm출력, calls 작업모드설정(0) and shows a message before any
                 ' connection is opened.
                 Me.Cursor = Cursors.Arrow
-                abok.Dispose()
+                frm출력.Dispose()
                 작업모드설정(0)
                 MsgBox("양식이 정의되지않았습니다 ")
                 Exit Sub
@@ -401,7 +401,7 @@ Partial Public Class JEGODAY
 
         lb안내.Text = "전기이월"
         ' subf_자료로드 returning 0 ends the run in the same way as a failed valuation.
-        If subf_자료로드(conOLE, abok) = 0 Then
+        If subf_자료로드(conOLE, frm출력) = 0 Then
             Me.Cursor = Cursors.Arrow
             conOLE.Close()
             작업모드설정(0)
@@ -412,11 +412,11 @@ Partial Public Class JEGODAY
         Me.Cursor = Cursors.Arrow
         Dim CNT As Integer
         ' The progress maximum starts as an estimate. It is raised or lowered after each stage as
-        ' real row counts become known, and ablj is reset to 0 before loading starts.
+        ' real row counts become known, and n진행바 is reset to 0 before loading starts.
         PBar1.Maximum = ablz.Rows.Count() * 3 + ably.Rows.Count()
-        ablj = 0
+        n진행바 = 0
         lb안내.Text = "일반거래"
-        If JEGO_OUT_PRINT(conOLE, abok) = 0 Then
+        If JEGO_OUT_PRINT(conOLE, frm출력) = 0 Then
             Me.Cursor = Cursors.Arrow
             conOLE.Close()
             작업모드설정(0)
@@ -425,25 +425,25 @@ Partial Public Class JEGODAY
         ' Worked example: with 100 rows in ablz and 20 in ably, the first estimate is 320. If JEGO_OUT_PRINT
         ' leaves 50 grid rows, the maximum becomes 100 + 20 + 100 = 220.
         CNT = ablz.Rows.Count()
-        PBar1.Maximum = CNT + ably.Rows.Count() + abok.fpS.RowCount * 2
+        PBar1.Maximum = CNT + ably.Rows.Count() + frm출력.fpS.RowCount * 2
         lb안내.Text = "제조거래"
         ' JEGODAY_CALC's result is not checked, so production loading never aborts the run.
         JEGODAY_CALC(conOLE)
         CNT = CNT + ably.Rows.Count()
-        PBar1.Maximum = CNT + abok.fpS.RowCount * 2
+        PBar1.Maximum = CNT + frm출력.fpS.RowCount * 2
         ' tmpCnt records the grid row count before JEGODAY_RESET runs. CNT therefore grows by the rows
         ' present before that step, while the new maximum uses the current count.
-        Dim tmpCnt As Integer = abok.fpS.RowCount
+        Dim tmpCnt As Integer = frm출력.fpS.RowCount
         lb안내.Text = "재고평가"
         JEGODAY_RESET()
         CNT = CNT + tmpCnt
-        PBar1.Maximum = CNT + abok.fpS.RowCount
+        PBar1.Maximum = CNT + frm출력.fpS.RowCount
         lb안내.Text = "지급금 계산및 디비구축"
         ' The final routine is chosen with the same one-based index as the layout setup. Layouts 8
         ' and undefined indexes have already exited, so they never reach here.
         Select Case cb양식.SelectedIndex + 1
             Case 1
-                abuj(conOLE)
+                F행재계산(conOLE)
             Case 2
                 재고올림기간(conOLE)
             Case 3
@@ -468,22 +468,22 @@ Partial Public Class JEGODAY
         ' path leave it closed.
         conOLE.Close()
 
-        ' A grid with no rows after every step ends with 작업모드설정(0), a message and disposal of abok.
-        If abok.fpS.RowCount = 0 Then
+        ' A grid with no rows after every step ends with 작업모드설정(0), a message and disposal of frm출력.
+        If frm출력.fpS.RowCount = 0 Then
             작업모드설정(0)
 
             Me.Cursor = Cursors.Arrow
             SIGN("해당거래가 존재하지않습니다", 2, "", True, False, True)
-            abok.Dispose()
+            frm출력.Dispose()
             Exit Sub
         End If
 
         ' The subtotal, one-row subtotal and subtotals-only options come straight from the
         ' checkboxes. The grand-total row is labelled "합계".
-        abok.P합계표시(ck소계.Checked, False, "합계", 0, ck한건소계표시.Checked, 1, ck소계만출력.Checked)    '소계와 총합계 표시 
-        ' ablk becomes True only on this path, after the data has loaded and the totals have been
+        frm출력.P합계표시(ck소계.Checked, False, "합계", 0, ck한건소계표시.Checked, 1, ck소계만출력.Checked)    '소계와 총합계 표시 
+        ' is작업완료 becomes True only on this path, after the data has loaded and the totals have been
         ' added.
-        ablk = True
+        is작업완료 = True
 
     End Sub
 End Class

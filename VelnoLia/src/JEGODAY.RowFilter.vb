@@ -5,7 +5,7 @@ Partial Public Class JEGODAY
     ''' Returns True when the row should be printed, rereading the option controls on every call and
     ''' testing them against the Decimal fields.
     ''' </summary>
-    Private Function abui(ByVal row As Integer) As Boolean
+    Private Function is출력행(ByVal row As Integer) As Boolean
 
         ' When this check returns True, the row is rejected before any option is looked at.
         If (VelnoLia.BdmAuthClass.msbAuth(12864)) Then Return False
@@ -15,7 +15,7 @@ Partial Public Class JEGODAY
         Else
             ' Runs before any of the Decimal fields below are read for this row.
             Call subg_월단위읽(row)
-            abui = True
+            is출력행 = True
 
             ' With exclusion on, the tests use > 0, so negatives count as empty; for example, abmh
             ' = -3 under rd기말재고 is dropped here but kept by the Else branch, which tests <> 0.
@@ -24,14 +24,14 @@ Partial Public Class JEGODAY
                 ' Each clause is True unless its radio is checked, so only the checked radio's
                 ' condition applies; the eight abn fields form the movement test and abmd or abmh
                 ' the stock test.
-                abui = abui _
+                is출력행 = is출력행 _
                     AndAlso (Not rd입출고있는품목only.Checked OrElse (abnq > 0 Or abnr > 0 Or abnu > 0 Or abnv > 0 Or abns > 0 Or abnt > 0 Or abnw > 0 Or abnx > 0)) _
                     AndAlso (Not rd기말재고.Checked OrElse abmh > 0) _
                     AndAlso (Not rd입출고OR재고있는품목only.Checked OrElse (abmd > 0 Or abmh > 0 Or abnq > 0 Or abnr > 0 Or abnu > 0 Or abnv > 0 Or abns > 0 Or abnt > 0 Or abnw > 0 Or abnx > 0)) _
                     AndAlso (Not rd입출고AND재고있는품목only.Checked OrElse ((abmd > 0 Or abmh > 0) And (abnq > 0 Or abnr > 0 Or abnu > 0 Or abnv > 0 Or abns > 0 Or abnt > 0 Or abnw > 0 Or abnx > 0))) _
                     AndAlso (Not rd입출고없고재고있는품목only.Checked OrElse ((abmd > 0 Or abmh > 0) And (abnq = 0 And abnr = 0 And abnu = 0 And abnv = 0 And abns = 0 And abnt = 0 And abnw = 0 And abnx = 0)))
             Else
-                abui = abui _
+                is출력행 = is출력행 _
                     AndAlso (Not rd입출고있는품목only.Checked OrElse (abnq <> 0 Or abnr <> 0 Or abnu <> 0 Or abnv <> 0 Or abns <> 0 Or abnt <> 0 Or abnw <> 0 Or abnx <> 0)) _
                     AndAlso (Not rd기말재고.Checked OrElse abmh <> 0) _
                     AndAlso (Not rd입출고OR재고있는품목only.Checked OrElse (abmd <> 0 Or abmh <> 0 Or abnq <> 0 Or abnr <> 0 Or abnu <> 0 Or abnv <> 0 Or abns <> 0 Or abnt <> 0 Or abnw <> 0 Or abnx <> 0)) _
@@ -40,7 +40,7 @@ Partial Public Class JEGODAY
 
             End If
             ' Applies in both branches, and abmj is read only here.
-            abui = abui _
+            is출력행 = is출력행 _
              AndAlso (Not rd마이너스현재고only.Checked OrElse abmj < 0)
         End If
     End Function

@@ -26,7 +26,7 @@ Partial Public Class JEGODAY
     ''' return early when ck전체출력 is checked, then run a chain of filter tests that can only clear
     ''' the result.
     ''' </summary>
-    Private Function abuh(ByVal reader As OleDb.OleDbDataReader, ByVal index As Integer) As Boolean
+    Private Function F행자료읽기(ByVal reader As OleDb.OleDbDataReader, ByVal index As Integer) As Boolean
         '≪2007년 12월 07일 금요일≫
         'rd본사 처리 추가
         If rd본사.Checked Then

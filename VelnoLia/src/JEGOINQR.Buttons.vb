@@ -86,7 +86,7 @@ Partial Public Class JEGOINQR
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
-    Private Sub acar()
+    Private Sub F품목조회화면정의()
         Dim chkCell As New CheckBoxCellType
         Dim i As Integer
         Dim fieldNo As Integer
@@ -232,11 +232,11 @@ Partial Public Class JEGOINQR
         frm.ShowDialog()
         If frm.DialogResult = Windows.Forms.DialogResult.OK Then
             frm.Dispose()
-            ' The order matters: start the stopwatch, DataLoad, acap(False), and only then search
+            ' The order matters: start the stopwatch, DataLoad, F품목목록채우기(False), and only then search
             ' the reloaded rows for the code.
             Me.abyq.Start()
             DataLoad(False, False, 0)
-            acap(False)
+            F품목목록채우기(False)
             F품목행선택(Me.abyt)
         End If
         frm.Dispose()
@@ -304,7 +304,7 @@ Partial Public Class JEGOINQR
             frmWS.Dispose()
             Me.abyq.Start()
             DataLoad(False, False, 0)
-            acap(False)
+            F품목목록채우기(False)
             ' Keeps the same row index after reload, falling back to the new last row. For
             ' example, deleting row 9 of 10 leaves 9 rows, so 9 > 8 and row 8 is selected; an
             ' empty grid selects nothing.
@@ -339,7 +339,7 @@ Partial Public Class JEGOINQR
                 frmAS_item.Dispose()
                 Me.abyq.Start()
                 DataLoad(False, False, Me.abyu)
-                acap(False)
+                F품목목록채우기(False)
                 F품목행선택(Me.abyt)
             End If
             frmAS_item.Dispose()

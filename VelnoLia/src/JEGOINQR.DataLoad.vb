@@ -28,7 +28,7 @@ Partial Public Class JEGOINQR
         Me.Cursor = Cursors.WaitCursor
 
 
-        acar()
+        F품목조회화면정의()
 
 
         Dim sql, sqlStr As String

@@ -12,7 +12,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
     ''' then the extended columns, colours and fonts. Afterwards the grid may be sorted and its
     ''' first cell selected, and a slow load can prompt a settings change.
     ''' </summary>
-    Private Sub acap(Optional 성별 As Boolean = False)
+    Private Sub F품목목록채우기(Optional 성별 As Boolean = False)
         ' Returns at once when this check holds, before the cursor, the timing values or the
         ' grid are touched.
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(12976) Then Return

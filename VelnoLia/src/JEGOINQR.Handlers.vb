@@ -10,7 +10,7 @@ Partial Public Class JEGOINQR
 #Region " Windows Form Designer generated code "
 
 	''' <summary>
-	''' Started just before every DataLoad and acap pair in this class.
+	''' Started just before every DataLoad and F품목목록채우기 pair in this class.
 	''' </summary>
 	Private swt As Stopwatch
 	Private m_sa유통구조 As Integer
@@ -144,11 +144,11 @@ Partial Public Class JEGOINQR
 		If Not is로드완료 Then
 			Exit Sub
 		End If
-		' The row is taken before the reload because DataLoad and acap rebuild the sheet.
+		' The row is taken before the reload because DataLoad and F품목목록채우기 rebuild the sheet.
 		Dim row As Integer = lstItem.ActiveRowIndex
 		swt.Start()
 		DataLoad(False, False, 0)
-		acap(False)
+		F품목목록채우기(False)
 		If row <= lstItem.RowCount - 1 Then
 			lstItem.SetActiveCell(row, 0)
 			lstItem.AddSelection(row, 0, 1, 1)
@@ -197,7 +197,7 @@ Partial Public Class JEGOINQR
 		swt.Start()
 		If MainUt.JEGOCHECK(al코드, Nothing) Then
 			DataLoad(False, True, 0)
-			acap(True)
+			F품목목록채우기(True)
 			If row <= lstItem.RowCount - 1 Then
 				lstItem.SetActiveCell(row, 0)
 				lstItem.AddSelection(row, 0, 1, 1)
@@ -305,7 +305,7 @@ Partial Public Class JEGOINQR
 		is멀티체크 = ctm다중선택모드.Checked
 		swt.Start()
 		DataLoad(False, False, 0)
-		acap(False)
+		F품목목록채우기(False)
 	End Sub
 
 	Private Sub ctm지점재고조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm지점재고조회.Click
@@ -462,7 +462,7 @@ Partial Public Class JEGOINQR
 				CallByName(frm, "", CallType.Method)
 				swt.Start()
 				DataLoad(False, False, m_sa새코드)
-				acap(False)
+				F품목목록채우기(False)
 				F품목행선택(m_sa코드)
 			End If
 		End If
@@ -480,7 +480,7 @@ Partial Public Class JEGOINQR
 		util.cfg("", util.StrIF(ck거래품목만보기.Checked, "", ""))
 		swt.Start()
 		DataLoad(False, False, 0)
-		acap(False)
+		F품목목록채우기(False)
 	End Sub
 
 	Private Sub ck거래품목굵게표시_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck거래품목굵게표시.CheckedChanged
@@ -490,7 +490,7 @@ Partial Public Class JEGOINQR
 		End If
 		swt.Start()
 		DataLoad(False, False, 0)
-		acap(False)
+		F품목목록채우기(False)
 	End Sub
 
 	Private Sub ctm다중선택시순서기억_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm다중선택시순서기억.Click

@@ -443,7 +443,7 @@ Partial Module util
     ''' Converts a 1-based column number to spreadsheet letters in bijective base 26. For example,
     ''' 28 gives remainder 1 → "B", then 1 gives remainder 0 → "A", so the result is "AB".
     ''' </summary>
-    Private Function apdm(ByVal columnNumber As Integer) As String
+    Private Function F열문자변환(ByVal columnNumber As Integer) As String
         Dim i As Integer = columnNumber
         Dim result As String = String.Empty
 
@@ -464,7 +464,7 @@ Partial Module util
     ''' </summary>
     Public Function ToXLS(ByVal row As Integer, ByVal col As Integer) As String
 
-        Return apdm(col + 1) & row + 1
+        Return F열문자변환(col + 1) & row + 1
 
     End Function
     Public Function rXLS(ByVal A As Integer) As Integer

@@ -472,7 +472,7 @@ DISPLAY_FONT:
     ''' <summary>
     ''' Sets config.x서버시계 and x가상시계 from UtilWebService.GetDate. The flag x시계동기화실행중 makes
     ''' overlapping calls return True at once. Every exit clears that flag except the threaded path,
-    ''' where apdn clears it when it finishes. When is반드시실행 is False, the sync is skipped if the
+    ''' where F시계동기화스레드 clears it when it finishes. When is반드시실행 is False, the sync is skipped if the
     ''' last run started under 30 minutes ago.
     ''' </summary>
     Public Function F시계동기화(Optional ByVal is스레드금지 As Boolean = False, Optional ByVal is반드시실행 As Boolean = True) As Boolean
@@ -515,9 +515,9 @@ DISPLAY_FONT:
 
         '인터넷으로 시계재조정
         If Not is스레드금지 And Not config.svTM_SERVER = 1 Then
-            ' The thread is started and True is returned before the server answers; apdn fills in
+            ' The thread is started and True is returned before the server answers; F시계동기화스레드 fills in
             ' config later.
-            Dim adn As New Threading.Thread(AddressOf apdn)
+            Dim adn As New Threading.Thread(AddressOf F시계동기화스레드)
             adn.Start()
 
             Return True
@@ -547,7 +547,7 @@ DISPLAY_FONT:
     ''' Runs the background sync. It matches the synchronous branch but calls GetDate(False), and it
     ''' clears the running flag at the end even after an error.
     ''' </summary>
-    Private Sub apdn()
+    Private Sub F시계동기화스레드()
         '실행중임을 표시하고
         config.x시계동기화실행중 = True
 
