@@ -2,12 +2,12 @@ Partial Public Class MemberGtNew
 
     ''' <summary>
     ''' The card as its callers open it: agtn is the job shown in the title ("수정", "조회", "CHAIN_LINK"...)
-    ''' and agto the number of the record to load (0 for a new one).
+    ''' and n회원번호 the number of the record to load (0 for a new one).
     ''' </summary>
     Public Sub New(ByVal pWORK As String, ByVal p번호 As Integer)
         Me.New()
         agtn = pWORK
-        agto = p번호
+        n회원번호 = p번호
     End Sub
 
     ''' <summary>

@@ -5,13 +5,13 @@ Partial Public Class MemberGtNew
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Closing is blocked when 이메일체크 returns False. When text has been edited (agtl) and the result
+    ''' Closing is blocked when 이메일체크 returns False. When text has been edited (is수정됨) and the result
     ''' is not OK, a Yes/No prompt appears and No keeps the form open. bt저장 sets OK before Close, so
     ''' a successful save closes without asking, while bt취소 and a failed save still prompt.
     ''' </summary>
     Private Sub MemberGtNew_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If 이메일체크() = False Then e.Cancel = True : Exit Sub
-        If agtl = True AndAlso Me.DialogResult <> DialogResult.OK Then
+        If is수정됨 = True AndAlso Me.DialogResult <> DialogResult.OK Then
             If MsgBox("변경된 사항이 있습니다", MsgBoxStyle.YesNo, MUV("VqhPkCjA")) = MsgBoxResult.No Then
                 e.Cancel = True : Exit Sub
             End If
@@ -29,7 +29,7 @@ Partial Public Class MemberGtNew
         ' The order of this array matters because the gender column stores cb성별.SelectedIndex: 0
         ' is 남 and 1 is 여.
         cb성별.DataSource = New String() {"남", "여"}
-        Me.Text = "회원정보 [" & agtn & "] - " & agto & "번 회원"
+        Me.Text = "회원정보 [" & agtn & "] - " & n회원번호 & "번 회원"
         ' The record loads before the TextChanged handlers are attached and before agtm is set, so
         ' filling the fields does not mark the form as changed.
         LoadMember()
@@ -41,32 +41,32 @@ Partial Public Class MemberGtNew
                 AddHandler con.TextChanged, AddressOf ChangeCheck
             End If
         Next
-        ' From here on, any edit in a hooked text box sets agtl.
+        ' From here on, any edit in a hooked text box sets is수정됨.
         agtm = True
     End Sub
 
     ''' <summary>
-    ''' Edits are ignored until Load has finished. Once agtl is set, FormClosing asks before
+    ''' Edits are ignored until Load has finished. Once is수정됨 is set, FormClosing asks before
     ''' discarding changes. Nothing shown here resets it to False.
     ''' </summary>
     Private Sub ChangeCheck(ByVal sender As Object, ByVal e As System.EventArgs)
         If agtm = False Then Exit Sub
-        agtl = True
+        is수정됨 = True
     End Sub
 
     Private Sub LoadMember()
         If Mdi_Main.bWebServer = "1" Then Exit Sub
-        ' The MUV result is joined with the record number agto to form the select text. Fill opens
-        ' and closes agts itself.
-        agtw = New OleDb.OleDbDataAdapter(MUV("uemvMFRA") & agto, agts)
-        agtv = New DataTable
-        agtw.Fill(agtv)
-        ' When no row matches agto, the message is shown and the form closes with Cancel.
-        If agtv.Rows.Count = 0 Then
+        ' The MUV result is joined with the record number n회원번호 to form the select text. Fill opens
+        ' and closes conn자료 itself.
+        da자료 = New OleDb.OleDbDataAdapter(MUV("uemvMFRA") & n회원번호, conn자료)
+        dt자료 = New DataTable
+        da자료.Fill(dt자료)
+        ' When no row matches n회원번호, the message is shown and the form closes with Cancel.
+        If dt자료.Rows.Count = 0 Then
             MsgBox(MUV("aZdOPv3p/ODet9xsPf3hOFt8HN4vDGLVs7waOenokPlhKF7ysoIva18a"), MsgBoxStyle.Critical, Nothing)
             Me.DialogResult = DialogResult.Cancel : Me.Close()
         Else
-            With agtv.Rows(0)
+            With dt자료.Rows(0)
                 tb성명.Text = util.NullToStr(.Item(MUV("WACs")))
                 tb관리코드.Text = util.NullToStr(.Item(MUV("CFyXUjEm")))
                 tb직장.Text = util.NullToStr(.Item(MUV("XVwwMz7tNQ==")))
@@ -275,8 +275,8 @@ Partial Public Class MemberGtNew
         If tb성명.Text.Trim = "" Then tb성명.Focus() : Exit Sub
 
         '20210220 중복사원 점검 후 추가
-        If ItemUT.F중복사원명함검사("", agto, tb성명.Text, Me.CHAIN_CUST항목추가) = False Then
-            ' Saving stops when the duplicate check on name and agto, with CHAIN_CUST항목추가 as the
+        If ItemUT.F중복사원명함검사("", n회원번호, tb성명.Text, Me.CHAIN_CUST항목추가) = False Then
+            ' Saving stops when the duplicate check on name and n회원번호, with CHAIN_CUST항목추가 as the
             ' last argument, returns False.
             Exit Sub
         Else
@@ -287,17 +287,17 @@ Partial Public Class MemberGtNew
         ' The row is fetched again with a fresh adapter. The OleDbCommandBuilder derives the
         ' update command from this select, and that needs the select to return the table's key
         ' column.
-        agtw = New OleDb.OleDbDataAdapter(MUV("eYmNR7ZFLTDYUFUCCqK4U9IKLch5VRQBz5I=") & agto, agts)
-        agtu = New OleDb.OleDbCommandBuilder(agtw)
-        agtv = New DataTable
-        agtw.Fill(agtv)
-        If agtv.Rows.Count = 0 Then
+        da자료 = New OleDb.OleDbDataAdapter(MUV("eYmNR7ZFLTDYUFUCCqK4U9IKLch5VRQBz5I=") & n회원번호, conn자료)
+        cb자료 = New OleDb.OleDbCommandBuilder(da자료)
+        dt자료 = New DataTable
+        da자료.Fill(dt자료)
+        If dt자료.Rows.Count = 0 Then
             MsgBox(MUV("aZdOPv3p/ODet9xsPf3hOFt8HN4vDGLVs7waOenokPlhKF7ysoIva18a"), MsgBoxStyle.Critical, Nothing)
             Me.Cursor = Cursors.Default
             Me.DialogResult = DialogResult.Cancel : Me.Close()
             Exit Sub
         Else
-            With agtv.Rows(0)
+            With dt자료.Rows(0)
                 ' Each value is cut with util.drLEFT to a fixed length before storing, for example
                 ' 40 for the name and 4000 for the memo.
                 .Item(MUV("WACs")) = util.drLEFT(tb성명.Text, 40)
@@ -356,8 +356,8 @@ Partial Public Class MemberGtNew
 
             Try
                 ' When the update throws, the error is shown and the form closes with Cancel.
-                ' Since agtl is set, FormClosing still asks whether to discard the edits.
-                agtw.Update(agtv)
+                ' Since is수정됨 is set, FormClosing still asks whether to discard the edits.
+                da자료.Update(dt자료)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, Nothing)
                 Me.DialogResult = DialogResult.Cancel : Me.Close()
@@ -374,29 +374,29 @@ Partial Public Class MemberGtNew
     End Sub
 
     ''' <summary>
-    ''' Counts matching records for the typed name apart from record agto. Single quotes are doubled
+    ''' Counts matching records for the typed name apart from record n회원번호. Single quotes are doubled
     ''' so the name fits inside a quoted SQL literal.
     ''' </summary>
     Private Sub bt중복검사_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt중복검사.Click
         '전체 중복 검사
         '  확인 체크
         If Mdi_Main.bWebServer = "1" Then Exit Sub
-        agts.Open()
-        agtt = agts.CreateCommand
-        agtt.CommandText = MUV("q9VrqA6FtPkhiGkjrbf0McIsynfKjSTB/0DtgMgcZ1pNUyygICrTDYZei7ZyJI/1ONo8CsMAiXzur+KU") & CStr(agto) & MUV("/n1fvL88mhNOydF6eoMyk54NNn8=") & Me.tb성명.Text.Replace("'", "''") & MUV("iCU=")
+        conn자료.Open()
+        cmd자료 = conn자료.CreateCommand
+        cmd자료.CommandText = MUV("q9VrqA6FtPkhiGkjrbf0McIsynfKjSTB/0DtgMgcZ1pNUyygICrTDYZei7ZyJI/1ONo8CsMAiXzur+KU") & CStr(n회원번호) & MUV("/n1fvL88mhNOydF6eoMyk54NNn8=") & Me.tb성명.Text.Replace("'", "''") & MUV("iCU=")
         ' When CHAIN_CUST항목추가 is -1 or lower, the first query is used. Otherwise it is replaced by
         ' a query that also appends that value.
         If CHAIN_CUST항목추가 > -1 Then '입점업체 항목 추가 체크
-            agtt.CommandText = MUV("q9VryhqFm9snpnZ76hsV0bk8e+ZL1ij9OJWgJtR2hGRWS3HIJzvpEYRgo6N5bL/3HdpjFcEQgGvf+ZSHd1FFiQ==") & CStr(agto) & MUV("4U61qK+0naarI1AkXAhb5AAD8BqwOlWX5wyooD8iMAK8W02mZjF9kRdryo8QJIPng+9uVseiV6+fmCY=") & Me.tb성명.Text.Replace("'", "''") & MUV("yig=") & CStr(CHAIN_CUST항목추가)
+            cmd자료.CommandText = MUV("q9VryhqFm9snpnZ76hsV0bk8e+ZL1ij9OJWgJtR2hGRWS3HIJzvpEYRgo6N5bL/3HdpjFcEQgGvf+ZSHd1FFiQ==") & CStr(n회원번호) & MUV("4U61qK+0naarI1AkXAhb5AAD8BqwOlWX5wyooD8iMAK8W02mZjF9kRdryo8QJIPng+9uVseiV6+fmCY=") & Me.tb성명.Text.Replace("'", "''") & MUV("yig=") & CStr(CHAIN_CUST항목추가)
         End If
         ' ExecuteScalar returns an Object, and with Option Strict Off it is compared to 0
         ' late-bound. Any positive count reports a duplicate.
-        If agtt.ExecuteScalar > 0 Then
+        If cmd자료.ExecuteScalar > 0 Then
             MsgBox(MUV("q9VrqA6FtPkhiGkjrbf0McIsynfKjSTB/0DtgMgcAAOiQw=="), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MUV("iBzvsVfswCM="))
         Else
             MsgBox(MUV("q9VrqA6FtPkhiGkjrfGvMpvD8gTDyJD2qD22qtA2AKsRkhPKr3ZzKcAQTTq6oQ=="), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, MUV("iBzvsVfsxyM="))
         End If
-        agts.Close()
+        conn자료.Close()
     End Sub
 
     ''' <summary>
@@ -405,12 +405,12 @@ Partial Public Class MemberGtNew
     ''' </summary>
     Function DbAppend(ByVal p명함명 As String) As Integer
         Dim iId As Integer
-        agts.Open() : agtt = agts.CreateCommand : Dim tran As OleDb.OleDbTransaction = agts.BeginTransaction : agtt.Transaction = tran
+        conn자료.Open() : cmd자료 = conn자료.CreateCommand : Dim tran As OleDb.OleDbTransaction = conn자료.BeginTransaction : cmd자료.Transaction = tran
         Try
-            agtt.CommandText = MUV("q9VrqA6FtPkhiGkjrbf0McIsynfKjSTB/0DtgMgcn9/Mzyygx7/IkL8p1tfXCVZ4WA42inR0yugkWIwVuoIcrPmF8zI=")
-            agtt.ExecuteNonQuery()
-            agtt.CommandText = MUV("q9VrqA6FtPkhiGkjrbf011dnrgIiouUt34lvJMDEl9YX+bq/rJCTpY7Q2JVk6Ri+HLleeKuVvAgbdVkHVXEfexq9wkLeeK9+")
-            iId = agtt.ExecuteScalar
+            cmd자료.CommandText = MUV("q9VrqA6FtPkhiGkjrbf0McIsynfKjSTB/0DtgMgcn9/Mzyygx7/IkL8p1tfXCVZ4WA42inR0yugkWIwVuoIcrPmF8zI=")
+            cmd자료.ExecuteNonQuery()
+            cmd자료.CommandText = MUV("q9VrqA6FtPkhiGkjrbf011dnrgIiouUt34lvJMDEl9YX+bq/rJCTpY7Q2JVk6Ri+HLleeKuVvAgbdVkHVXEfexq9wkLeeK9+")
+            iId = cmd자료.ExecuteScalar
             tran.Commit()
         Catch e As Exception
             Try
@@ -426,7 +426,7 @@ Partial Public Class MemberGtNew
             End Try
             iId = 0
         End Try
-        agts.Close()
+        conn자료.Close()
         Return iId
     End Function
 

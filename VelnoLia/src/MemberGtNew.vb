@@ -58,14 +58,14 @@ Partial Public Class MemberGtNew
     ''' The form's private state starts with these values: the two Boolean flags start False, the
     ''' status string starts empty, and the photo-save flag starts True rather than False.
     ''' </summary>
-    Private agtl As Boolean = False
+    Private is수정됨 As Boolean = False
     Private agtm As Boolean = False
     Private agtn As String = ""
     ''' <summary>
     ''' gli저장위치 and gli저장행 have no initializer, so they start at 0, and glb저장파일 starts as Nothing,
     ''' not an empty string, which matters for any comparison or length check made before it is set.
     ''' </summary>
-    Private agto As Integer
+    Private n회원번호 As Integer
     Private glb저장파일 As String
     Private agtq As Integer
     Private glb사진저장실패 As Boolean = True
@@ -76,7 +76,7 @@ Partial Public Class MemberGtNew
     ''' must already hold a usable value by then; creating an OleDbConnection does not open it, so
     ''' nothing touches the database yet.
     ''' </summary>
-    Dim agts As OleDbConnection = New OleDbConnection(ConnStr)
+    Dim conn자료 As OleDbConnection = New OleDbConnection(ConnStr)
 
     ''' <summary>
     ''' These ADO.NET objects are only declared here and stay Nothing until assigned. An
@@ -84,11 +84,11 @@ Partial Public Class MemberGtNew
     ''' from the adapter's select command, so the select must return key columns for updates to
     ''' work.
     ''' </summary>
-    Dim agtt As System.Data.OleDb.OleDbCommand
-    Dim agtu As System.Data.OleDb.OleDbCommandBuilder
+    Dim cmd자료 As System.Data.OleDb.OleDbCommand
+    Dim cb자료 As System.Data.OleDb.OleDbCommandBuilder
 
-    Dim agtv As System.Data.DataTable
-    Dim agtw As System.Data.OleDb.OleDbDataAdapter
+    Dim dt자료 As System.Data.DataTable
+    Dim da자료 As System.Data.OleDb.OleDbDataAdapter
 
     ''' <summary>
     ''' Like the other Boolean fields, agtx defaults to False, and the constructor sets it again.
