@@ -79,7 +79,7 @@ Partial Public Class ItemGet
 
     ''' <summary>
     ''' Runs when the form has closed and lowers the shared modal-window counter in config by exactly
-    ''' one, undoing the count Load (xtm) added.
+    ''' one, undoing the count Load (ItemGet_Load) added.
     ''' </summary>
     Private Sub xus(sender As Object, e As System.EventArgs) Handles Me.FormClosed
         config.x모달창카운트 -= 1

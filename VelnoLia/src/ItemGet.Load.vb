@@ -8,7 +8,7 @@ Partial Public Class ItemGet
     ''' first, then the category list and the product row read over xrt, then the field fills, and
     ''' last the TextChanged wiring, so none of the programmatic fills reach xtn.
     ''' </summary>
-    Private Sub xtm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ItemGet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         ' The counter goes up on every load, and nothing in this handler lowers it.
         config.x모달창카운트 = config.x모달창카운트 + 1
@@ -137,7 +137,7 @@ Partial Public Class ItemGet
         up이월연도.Value = up이월연도.Maximum
         '
         '
-        xts(sender, e)
+        up이월연도_ValueChanged(sender, e)
         
 
         ' The connection stays open until the close below, because the category fill, the row fill

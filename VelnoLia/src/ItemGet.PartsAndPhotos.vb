@@ -96,7 +96,7 @@ Partial Public Class ItemGet
                     Exit For
                 End If
             Next
-            ' In liquor mode the part name is edited through cb주종, whose change handler xvb
+            ' In liquor mode the part name is edited through cb주종, whose change handler cb주종_SelectedIndexChanged
             ' copies the chosen text into this hidden box.
             tb부위.Visible = False '부위숨기기
         Else
@@ -268,7 +268,7 @@ Partial Public Class ItemGet
     ''' Keeps tb부위 equal to the chosen liquor kind, which xuz later matches against to restore
     ''' the selection.
     ''' </summary>
-    Private Sub xvb(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb주종.SelectedIndexChanged
+    Private Sub cb주종_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb주종.SelectedIndexChanged
 
         tb부위.Text = cb주종.Text
     End Sub

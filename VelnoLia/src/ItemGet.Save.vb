@@ -35,7 +35,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
     ''' Shows the wait cursor and closes the dialog with Cancel. Nothing is written, including the
     ''' carry-over values.
     ''' </summary>
-    Private Sub xtp(ByVal a As Object, ByVal b As System.EventArgs) Handles bt취소.Click
+    Private Sub bt취소_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt취소.Click
         Cursor.Current = Cursors.WaitCursor
         DialogResult = Windows.Forms.DialogResult.Cancel : Me.Close()
     End Sub
@@ -55,11 +55,11 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
 
     End Sub
     ''' <summary>
-    ''' Saves the dialog in a fixed order. First it validates the input, then xtt writes the
+    ''' Saves the dialog in a fixed order. First it validates the input, then F이월재고저장 writes the
     ''' carry-over rows, then the ITEM_CODE row is updated, then the change log is written, and
     ''' finally the user's choices are stored. Only the final step closes the dialog with OK.
     ''' </summary>
-    Private Sub xtr(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장.Click
+    Private Sub bt저장_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장.Click
         ' An empty or blank product name stops the save and puts focus back on the name box.
         If tb품명.Text.Trim = "" Then tb품명.Focus() : Exit Sub
         ' The duplicate check runs only when the name, spec or management code differs from the
@@ -69,7 +69,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
 
         ' The carry-over stock, cost and boxes are written before the master row, through their
         ' own adapters. They therefore stay saved even if the master update below fails.
-        xtt()
+        F이월재고저장()
         Dim cnCOM As New OleDbConnection(config.ConnStr)
         Dim da As OleDbDataAdapter, cb As OleDbCommandBuilder
         Dim dt원장 As DataTable, dr원장 As DataRow
@@ -193,20 +193,20 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' Runs only after xsm is set. xtt is called before xsb is reloaded, so the values typed for
+    ''' Runs only after xsm is set. F이월재고저장 is called before xsb is reloaded, so the values typed for
     ''' the previous year are saved to that year first, and only then is the newly chosen year read.
     ''' </summary>
-    Private Sub xts(ByVal a As Object, ByVal b As System.EventArgs) Handles up이월연도.ValueChanged
+    Private Sub up이월연도_ValueChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles up이월연도.ValueChanged
         If Not xsm Then Exit Sub
 
         Cursor.Current = Cursors.WaitCursor
         xrs = util.cYY(up이월연도.Value)
-        xtt()
+        F이월재고저장()
         xsc = New OleDbDataAdapter("select * from 월별재고 where 년도='" & xrs & "' and 품목코드=" & xrq, xrt)
         xrv = New OleDbCommandBuilder(xsc)
         xsb = New DataTable() : xsc.Fill(xsb)
         ' If the chosen year has no row, a new row is made with the item code, 0 in every other
-        ' column from index 1 on, and the chosen year. This row reaches the database only at the next xtt.
+        ' column from index 1 on, and the chosen year. This row reaches the database only at the next F이월재고저장.
         If xsb.Rows.Count = 0 Then
             Dim dr이월 As DataRow, i As Integer
             dr이월 = xsb.NewRow
@@ -222,7 +222,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
         tb이월재고.Text = util.disp수량단가원본값(xsb.Rows(0)("재고"))
         tb이월단가.Text = util.disp수량단가원본값(xsb.Rows(0)("단가"))
         ' The box table is loaded only when cfgFJUNINP5 is 5. Otherwise xsd keeps its previous
-        ' value, and xtt skips the boxes while it is Nothing.
+        ' value, and F이월재고저장 skips the boxes while it is Nothing.
         If config.cfgFJUNINP5 = 5 Then
             xse = New OleDbDataAdapter("select * from 월별박스 where 년도='" & xrs & "' and 품목코드=" & xrq, xrt)
             xrv = New OleDbCommandBuilder(xse)
@@ -239,7 +239,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
     ''' Copies the carry-over text boxes into the first row of xsb and xsd and pushes them through
     ''' their adapters. A table that is Nothing or empty is skipped.
     ''' </summary>
-    Private Sub xtt()
+    Private Sub F이월재고저장()
         If Not (xsb Is Nothing) Then
             If xsb.Rows.Count > 0 Then
                 xsb.Rows(0)("재고") = util.drVAL(tb이월재고.Text, True)
@@ -258,7 +258,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
     ''' Turns off the cloud checker timer and opens the web address prompt. If no picture is set
     ''' yet, it starts from the last saved address.
     ''' </summary>
-    Private Sub xtu(ByVal a As Object, ByVal b As System.EventArgs) Handles bturl입력.Click
+    Private Sub bturl입력_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bturl입력.Click
         tm클라우드체커.Enabled = False
         Dim url값 As String = lb품목사진.Text
         If url값.Length = 0 Then
@@ -290,7 +290,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
             util.cfg(benv.XF품목_r이미지URL, frm.url)
         End If
     End Sub
-    Private Sub xtv(ByVal a As Object, ByVal b As System.EventArgs) Handles bt품목사진.Click
+    Private Sub bt품목사진_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt품목사진.Click
         tm클라우드체커.Enabled = False
         Dim opn As New OpenFileDialog()
         ' The file dialog opens in the last picture folder if it still exists. Otherwise it opens
