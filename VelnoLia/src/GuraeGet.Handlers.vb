@@ -233,8 +233,8 @@ tb비고4.KeyUp
         ElseIf strWhere = "tb부서" Then
             tb담당.Focus()
         ElseIf strWhere = "tb담당" Then
-            ' Focus moves on and tgq receives the contact name entered in tb담당.
-            tb이메일.Focus() : tgq(tb담당.Text)
+            ' Focus moves on and F최근담당추가 receives the contact name entered in tb담당.
+            tb이메일.Focus() : F최근담당추가(tb담당.Text)
         ElseIf strWhere = "tb이메일" Then
             이메일체크()
             ' The result of 이메일체크 is not used, so focus goes to tb주민번호 whatever the outcome.
@@ -360,10 +360,10 @@ tb비고4.KeyUp
         Dim dial As New ValraTraCredit
         dial.pWORK = teb
         dial.dt거래처 = tdy
-        ' Only an OK result runs tfb with the same sender and args; a cancel leaves the form
+        ' Only an OK result runs bt저장_Click with the same sender and args; a cancel leaves the form
         ' unchanged. The same pattern is used by the next two menu handlers.
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            tfb(sender, e)
+            bt저장_Click(sender, e)
         End If
         dial.Dispose()
         Cursor = Cursors.Arrow
@@ -375,7 +375,7 @@ tb비고4.KeyUp
         dial.pWORK = teb
         dial.dt거래처 = tdy
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            tfb(sender, e)
+            bt저장_Click(sender, e)
         End If
         dial.Dispose()
         Cursor = Cursors.Arrow
@@ -387,7 +387,7 @@ tb비고4.KeyUp
         dial.pWORK = teb
         dial.dt거래처 = tdy
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            tfb(sender, e)
+            bt저장_Click(sender, e)
         End If
         dial.Dispose()
         Cursor = Cursors.Arrow
@@ -468,8 +468,8 @@ tb비고4.KeyUp
         Dial.Dispose()
     End Sub
     Private Sub bt담당_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt담당.Click
-        ' tgp runs before the recent-search menu is shown.
-        tgp()
+        ' F최근담당목록읽기 runs before the recent-search menu is shown.
+        F최근담당목록읽기()
         ct최근검색처.Show(bt담당, New Point(18, 0))
     End Sub
     Private Sub ctm최근검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm최근검색1.Click, _

@@ -24,7 +24,7 @@ Partial Public Class GuraeGet
     ''' labels and applies them to the matching buttons, composes the bank caption, and turns the
     ''' address buttons green when read메신저거래처 returns something.
     ''' </summary>
-    Private Sub tew()
+    Private Sub F필드명표시()
 
         ' Each entry is {button, key}. The key is compared with column 0 of the layout table, so
         ' it must match that column's text exactly, or the button is left unchanged.
@@ -130,7 +130,7 @@ Partial Public Class GuraeGet
         Next
 
         ' Joins three captions into one. With captions "A", "B" and "C" the result is "A@B/C". A
-        ' second call would append again, so tew must run once per form instance.
+        ' second call would append again, so F필드명표시 must run once per form instance.
         bt통장명.Text = bt통장명.Text & "@" & bt예금주.Text & "/" & bt계좌.Text
 
         ' Any non-empty result from read메신저거래처 paints the postal code, address and mailing-address

@@ -2,12 +2,12 @@ Partial Public Class GuraeGet
     Inherits Form
 
     ''' <summary>
-    ''' tdt is set to True by tgt when one of the listed combo boxes changes its selection while tdu
+    ''' tdt is set to True by cb선택사항_SelectedIndexChanged when one of the listed combo boxes changes its selection while tdu
     ''' is True, and it is never cleared in this code.
     ''' </summary>
     Private tdt As Boolean
     ''' <summary>
-    ''' tdu gates tgt, so while it is False, selection changes in those combo boxes leave tdt
+    ''' tdu gates cb선택사항_SelectedIndexChanged, so while it is False, selection changes in those combo boxes leave tdt
     ''' untouched.
     ''' </summary>
     Private tdu As Boolean
@@ -18,10 +18,10 @@ Partial Public Class GuraeGet
     Private tep As ArrayList
 
     ''' <summary>
-    ''' tgp fills tep only when it is empty, so repeated calls never append the items twice, and
+    ''' F최근담당목록읽기 fills tep only when it is empty, so repeated calls never append the items twice, and
     ''' then reloads all twenty captions from the saved setting.
     ''' </summary>
-    Private Sub tgp()
+    Private Sub F최근담당목록읽기()
         If tep.Count = 0 Then
             tep.Add(ctm최근검색1)
             tep.Add(ctm최근검색2)
@@ -51,12 +51,12 @@ Partial Public Class GuraeGet
         Next
     End Sub
     ''' <summary>
-    ''' tgq moves a new name to the front, so with the list A,B,C,… entering X gives X,A,B,… and the
+    ''' F최근담당추가 moves a new name to the front, so with the list A,B,C,… entering X gives X,A,B,… and the
     ''' twentieth entry is dropped.
     ''' </summary>
-    Private Sub tgq(ByVal name As String)
+    Private Sub F최근담당추가(ByVal name As String)
         Dim newName As String = name
-        tgp()
+        F최근담당목록읽기()
         ' An exact match leaves the order unchanged and skips the save, and empty text matches any
         ' blank slot.
         For i As Integer = 0 To tep.Count - 1
@@ -70,7 +70,7 @@ Partial Public Class GuraeGet
         Next
         ctm최근검색1.Text = newName
         Dim list As String = ""
-        ' The saved string ends with a comma, for example "X,A,…,", and tgp reads it back in this
+        ' The saved string ends with a comma, for example "X,A,…,", and F최근담당목록읽기 reads it back in this
         ' form.
         For i As Integer = 0 To 19
             list = list & tep.Item(i).Text & ","
@@ -79,16 +79,16 @@ Partial Public Class GuraeGet
     End Sub
 
     ''' <summary>
-    ''' Leave and LostFocus both call tgq, and the second call finds the name already present and
+    ''' Leave and LostFocus both call F최근담당추가, and the second call finds the name already present and
     ''' returns.
     ''' </summary>
-    Private Sub tgr(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb담당.Leave
-        tgq(tb담당.Text)
+    Private Sub tb담당_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb담당.Leave
+        F최근담당추가(tb담당.Text)
     End Sub
-    Private Sub tgs(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb담당.LostFocus
-        tgq(tb담당.Text)
+    Private Sub tb담당_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb담당.LostFocus
+        F최근담당추가(tb담당.Text)
     End Sub
-    Private Sub tgt(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+    Private Sub cb선택사항_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
     cb부가세입력.SelectedIndexChanged, _
     cb단가처리법.SelectedIndexChanged, _
     cb단가등급.SelectedIndexChanged, _
@@ -103,7 +103,7 @@ Partial Public Class GuraeGet
     ''' <summary>
     ''' Selecting index 0 leaves the address as it is.
     ''' </summary>
-    Private Sub tgu(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb이메일.SelectedIndexChanged
+    Private Sub cb이메일_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb이메일.SelectedIndexChanged
         If cb이메일.SelectedIndex = 0 Then Exit Sub
         Dim atPos As Integer = drAT("@", tb이메일.Text, False)
         If atPos > 0 Then
@@ -113,7 +113,7 @@ Partial Public Class GuraeGet
         End If
     End Sub
 
-    Private Sub tgv(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt사업번호.Click
+    Private Sub bt사업번호_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt사업번호.Click
         Dim nowCo As String = tb사업자번호.Text
         휴폐업사업자번호조회(nowCo, "", True)
     End Sub
@@ -121,9 +121,9 @@ Partial Public Class GuraeGet
     ''' <summary>
     ''' After a Yes, all twenty captions are blanked and the setting is rewritten as twenty commas.
     ''' </summary>
-    Private Sub tgw(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt최근담당사용내역지우기.Click
+    Private Sub bt최근담당사용내역지우기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt최근담당사용내역지우기.Click
         If MsgBox("최근 담당 사용내역을 모두 지우시겠습니까?", MsgBoxStyle.YesNo, "LormeLia") = MsgBoxResult.Yes Then
-            tgp()
+            F최근담당목록읽기()
             For i As Integer = 0 To tep.Count - 1
                 tep.Item(i).Text = ""
             Next

@@ -6,7 +6,7 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
     ''' row 0, save it, log every column that differs from tdz, then store the chosen options under
     ''' tej and close the form.
     ''' </summary>
-    Private Sub tfb(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장.Click
+    Private Sub bt저장_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장.Click
         ' The number is checked only when it is filled in. It passes if it is valid as either a
         ' business number or a resident number; otherwise the user may still answer Yes and save
         ' it.
@@ -236,7 +236,7 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
     ''' Counts the rows in tec whose 상호 matches the typed text exactly, without trimming, and
     ''' reports whether that name exists. The text goes in as a positional OLE DB parameter.
     ''' </summary>
-    Private Sub tfc(ByVal a As Object, ByVal b As System.EventArgs) Handles bt중복검사.Click
+    Private Sub bt중복검사_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt중복검사.Click
         Dim cs As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         cs.Open()
         tdv = cs.CreateCommand

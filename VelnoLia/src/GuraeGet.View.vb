@@ -238,7 +238,7 @@ Partial Class GuraeGet
         초기화1()
         gb직원.Visible = False
 
-        tew()
+        F필드명표시()
         tex()
 
         If cfg숫자("", "거래관리카드팝업", "") = 1 Then If F특수업종(11) Then ctm거래관리카드팝업_Click(a, b)
