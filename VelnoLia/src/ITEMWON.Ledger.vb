@@ -70,7 +70,7 @@ Partial Public Class ITEMWON
                     ' reset, and the method leaves before any print form setup.
                     oConn.Close()
                     Me.Cursor = System.Windows.Forms.Cursors.Arrow
-                    zcm(False)
+                    F작업모드(False)
                     MsgBox(ex.Message)
                     Exit Sub
                 End Try
@@ -91,7 +91,7 @@ Partial Public Class ITEMWON
         Dim progressbar As Integer = DontChangeE.Rows.Count
         If gi품목코드.Length = 0 Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            zcm(False)
+            F작업모드(False)
             MsgBox("작업할 품목이 없습니다.", MsgBoxStyle.OkOnly) : Exit Sub
         End If
 
@@ -106,7 +106,7 @@ Partial Public Class ITEMWON
         ' A failed layout check stops the report with the cursor and timer reset.
         If CHK_FORM(iCol, f4arr.GetUpperBound(0), strT, "") = False Then   '2007.04.01
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            zcm(False)
+            F작업모드(False)
             Exit Sub
         End If
 

@@ -9,16 +9,16 @@ Partial Public Class ITEMWON
     ''' </summary>
     Dim yyk As System.Threading.Thread
     ''' <summary>
-    ''' Progress count that zcl copies into PBar1 on each timer tick; zcm resets it to 0.
+    ''' Progress count that F진행표시 copies into PBar1 on each timer tick; F작업모드 resets it to 0.
     ''' </summary>
     Dim yyl As Integer
     ''' <summary>
-    ''' Checked on every timer tick. When True, the run is finished up and frm is shown; zcm clears
+    ''' Checked on every timer tick. When True, the run is finished up and frm is shown; F작업모드 clears
     ''' it first, so the form is shown once.
     ''' </summary>
     Dim yym As Boolean
     ''' <summary>
-    ''' Start time in seconds from ToSECOND, recorded by zcm(True); the tick subtracts it to get
+    ''' Start time in seconds from ToSECOND, recorded by F작업모드(True); the tick subtracts it to get
     ''' elapsed time.
     ''' </summary>
     Dim yyn As Integer
@@ -47,7 +47,7 @@ Partial Public Class ITEMWON
     ''' Writes one "+" or "-" per checkbox, in the same order that load reads positions 1 to 6.
     ''' Example: only ck단가 checked gives "+-----".
     ''' </summary>
-    Private Sub zcg(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub ITEMWON_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim wClose As String = ""
 
         wClose &= StrIF(ck단가.Checked, "+", "-")
@@ -68,7 +68,7 @@ Partial Public Class ITEMWON
         End If
     End Sub
 
-    Private Sub zch(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
+    Private Sub ITEMWON_Load(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
 
         Me.KeyPreview = True
@@ -195,23 +195,23 @@ Partial Public Class ITEMWON
     End Sub
     Public Sub F라이트제한()
         If MAINWORK = "RIGHT" Then
-            ' zcm calls this after every run because zcm re-enables these groups.
+            ' F작업모드 calls this after every run because F작업모드 re-enables these groups.
             gb지점처리.Enabled = False : bt복수품목선택.Enabled = False : cb출력양식.Enabled = False
         End If
     End Sub
 
-    Private Sub zci(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
-        ' The button caption is the mode switch. zcm sets it to "취소" while a run is active, so any
+    Private Sub bt종료_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
+        ' The button caption is the mode switch. F작업모드 sets it to "취소" while a run is active, so any
         ' caption other than "종료" means cancel: abort the thread and restore the idle state.
         If bt종료.Text.Trim = "종료" Then
             Me.Close()
         Else
             yyk.Abort()
-            zcm(False)
+            F작업모드(False)
         End If
     End Sub
 
-    Private Sub zcj(ByVal a As Object, ByVal b As System.EventArgs) Handles bt복수품목선택.Click
+    Private Sub bt복수품목선택_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt복수품목선택.Click
         Dim I As Integer : Dim 항목수 As Integer
         Dim 폼 As SEL_ITEM = New SEL_ITEM()
 
@@ -234,10 +234,10 @@ Partial Public Class ITEMWON
         폼.Close()
     End Sub
 
-    Private Sub zck(ByVal a As Object, ByVal b As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal a As Object, ByVal b As System.EventArgs) Handles Timer1.Tick
         Dim yySnd As Integer
 
-        zcl()
+        F진행표시()
         ' Elapsed seconds since yyn. Example: start 100 and now 165 pass 65 to ToTIME; zero leaves
         ' the label unchanged.
         yySnd = ToSECOND(Now) - yyn
@@ -246,7 +246,7 @@ Partial Public Class ITEMWON
         End If
 
         If yym = True Then
-            zcm(False)
+            F작업모드(False)
             ' A modal caller gets frm as a dialog. Otherwise, when the 멀티자료창모드 setting is 0, frm
             ' becomes an MDI child of n메인폼 before Show.
             If Me.is모달폼 Then
@@ -259,7 +259,7 @@ Partial Public Class ITEMWON
         End If
     End Sub
 
-    Private Sub zcl()
+    Private Sub F진행표시()
         ' Returns early when yyl exceeds Maximum, since setting Value above it would throw, and
         ' when Maximum is zero, which would divide by zero. Example: yyl 30 of 120 shows 25%.
         If PBar1.Maximum <= 0 Or yyl > PBar1.Maximum Then Return
@@ -268,7 +268,7 @@ Partial Public Class ITEMWON
         lbPer.Text = ROUND(CDec(PBar1.Value / PBar1.Maximum * 100), 1) & "%"
     End Sub
 
-    Private Sub zcm(ByVal a As Boolean)
+    Private Sub F작업모드(ByVal a As Boolean)
         ' A argument of True means running: start the timer, lock the inputs, record the start
         ' time and caption the button "취소". False reverses all of this. yym is cleared in both
         ' cases.
@@ -288,10 +288,10 @@ Partial Public Class ITEMWON
         End If
         F라이트제한()
         yyl = 0
-        zcl()
+        F진행표시()
     End Sub
 
-    Private Sub zcn(ByVal a As Object, ByVal b As System.EventArgs) Handles bt인쇄.Click
+    Private Sub bt인쇄_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt인쇄.Click
         Dim strCTABLE As String
         yyw = DTOC(dt1.Value, False, 0)
         yyx = DTOC(dt2.Value, False, 0)
@@ -327,9 +327,9 @@ Partial Public Class ITEMWON
             End Select
         End If
 
-        ' zcm(True) starts the timer before the thread, and frm is registered in al독립폼 before F품목원장
+        ' F작업모드(True) starts the timer before the thread, and frm is registered in al독립폼 before F품목원장
         ' runs.
-        zcm(True)
+        F작업모드(True)
         frm = New frmPRINT()
         al독립폼.Add(New Object() {frm, ""})
         yyk = New Threading.Thread(AddressOf F품목원장) : yyk.Start()
