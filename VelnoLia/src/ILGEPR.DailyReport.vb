@@ -4,7 +4,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
 #Region " Windows Form 디자이너에서 생성한 코드 "
 #End Region
 
-    Private Sub wdk()
+    Private Sub F일계월계()
         ' Equal start and end dates mean a single-day report, which gets a one-line subtitle with
         ' the weekday.
         If MDAY1 = wcd Then
@@ -52,7 +52,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
 
         Dim cn As New OleDb.OleDbConnection(ConnStr) : cn.Open()
         If F전표읽기(cn, True) = False Then : cn.Close() : Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            Call wdh(False) : Exit Sub
+            Call F작업모드(False) : Exit Sub
         End If
 
         ' ILMAGAM works on this form's own DataSet, adapters and views, so its day closing changes
@@ -79,7 +79,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
         Do Until mject.WORKDATE > wcd
             wca = wca + 1
             If mject.is거래처집계 Then mject.F거래처집계(Me, cn, mject.WORKDATE, ck거래처집계_상호순.Checked)
-            If mject.ILMAGAMF(True) = False Then cn.Close() : MsgBox("루틴1 장애 - 실행취소" & vbCrLf & "전산실 연락요한번호 000-0000-0000 - 000002.") : Call wdh(False) : Exit Sub
+            If mject.ILMAGAMF(True) = False Then cn.Close() : MsgBox("루틴1 장애 - 실행취소" & vbCrLf & "전산실 연락요한번호 000-0000-0000 - 000002.") : Call F작업모드(False) : Exit Sub
             wca = wca + 1
             ' A single-day report always prints, even when there are no slips; in a range, empty
             ' days are skipped.
@@ -98,7 +98,7 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
         Page = 0
 
         If i_Page > 0 Then : wcb = True
-        Else : MsgBox("출력할 데이터가 없습니다.") : Call wdh(False)
+        Else : MsgBox("출력할 데이터가 없습니다.") : Call F작업모드(False)
         End If
     End Sub
 

@@ -7,7 +7,7 @@ Partial Public Class ILGEPR
     ''' </summary>
     Dim wbw() As Object
     ''' <summary>
-    ''' Gate read by wdo and wdr: while it is False, their change events return at once, so setting
+    ''' Gate read by wdo and cb간이이익법_SelectedIndexChanged: while it is False, their change events return at once, so setting
     ''' controls from code does not write settings or show messages.
     ''' </summary>
     Dim wby As Boolean
@@ -438,7 +438,7 @@ Partial Public Class ILGEPR
 
     End Sub
 
-    Private Sub wdp(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt관리은행.Click
+    Private Sub bt관리은행_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt관리은행.Click
         Dim dlg As New JI_RESIST
         dlg.is자금처리용 = True
         dlg.ShowDialog()
@@ -446,12 +446,12 @@ Partial Public Class ILGEPR
         DBUtil.Make전체명령하달("CREATE_MANAGED_BANK", "")
     End Sub
 
-    Private Sub wdq(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt할인어음한도.Click
+    Private Sub bt할인어음한도_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt할인어음한도.Click
         Dim 한도액 As New EmHalin
         한도액.ShowDialog()
     End Sub
 
-    Private Sub wdr(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb간이이익법.SelectedIndexChanged
+    Private Sub cb간이이익법_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb간이이익법.SelectedIndexChanged
         If Not wby Then Exit Sub
         MsgBox("설정을 변경하였습니다.", MsgBoxStyle.Information, "간이이익법")
         ' The combo index is zero-based while the stored value starts at 1: the first entry saves
@@ -462,7 +462,7 @@ Partial Public Class ILGEPR
 
     End Sub
 
-    Private Sub wds(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tb거래처시작범위.KeyUp, tb거래처끝범위.KeyUp
+    Private Sub tb거래처범위_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tb거래처시작범위.KeyUp, tb거래처끝범위.KeyUp
         Select Case e.KeyCode
             Case Keys.Escape
                 ' Marking the key handled stops further processing of Escape before the form
@@ -471,7 +471,7 @@ Partial Public Class ILGEPR
                 Me.Close()
         End Select
     End Sub
-    Private Sub wdt(ByVal sender As Object, ByVal e As EventArgs) Handles bt상세설명.Click
+    Private Sub bt상세설명_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt상세설명.Click
         Dim dlg As New QNAhelp
         dlg.url = UtilWebService.url_Help(206)
         ' Show is modeless, so the help window stays open next to this form; it opens help topic
@@ -484,7 +484,7 @@ Partial Public Class ILGEPR
     End Sub
 
     ''' <summary>
-    ''' Form 17 of frm양식변경 is the 매출이익리스트 layout that wdj reads.
+    ''' Form 17 of frm양식변경 is the 매출이익리스트 layout that F매출이익리스트 reads.
     ''' </summary>
     Private Sub bt매출이익양식변경_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt매출이익양식변경.Click
         Dim frm양식변경 As New frm양식변경(17)
@@ -513,7 +513,7 @@ Partial Public Class ILGEPR
     ''' True enters job mode: the timer runs, printing is disabled, the progress and done flag are
     ''' reset and the start time is taken. False leaves it and restores the cursor.
     ''' </summary>
-    Private Sub wdh(ByVal a As Boolean)
+    Private Sub F작업모드(ByVal a As Boolean)
         Timer1.Enabled = a
         bt인쇄.Enabled = Not a
         If a Then
@@ -525,19 +525,19 @@ Partial Public Class ILGEPR
     End Sub
 
     ''' <summary>
-    ''' Builds the chosen report on PER1 into a new frmPRINT: the profit list through wdj, the daily
-    ''' report and the cash book through wdk. Timer1 shows it once wcb is set.
+    ''' Builds the chosen report on PER1 into a new frmPRINT: the profit list through F매출이익리스트, the daily
+    ''' report and the cash book through F일계월계. Timer1 shows it once wcb is set.
     ''' </summary>
     Private Sub bt인쇄_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt인쇄.Click
         MDAY1 = DTOC(dt1.Value, False, 0)
         wcd = DTOC(dt2.Value, False, 0)
-        wdh(True)
+        F작업모드(True)
         wcv = New frmPRINT
         Me.Cursor = Cursors.WaitCursor
         If rd매출이익리스트.Checked Then
-            PER1 = New System.Threading.Thread(AddressOf wdj)
+            PER1 = New System.Threading.Thread(AddressOf F매출이익리스트)
         Else
-            PER1 = New System.Threading.Thread(AddressOf wdk)
+            PER1 = New System.Threading.Thread(AddressOf F일계월계)
         End If
         PER1.Start()
     End Sub
@@ -554,7 +554,7 @@ Partial Public Class ILGEPR
         Dim nScd As Integer = CInt(ToSECOND(x가상시계) - wdu)
         If nScd > 0 Then lbTIME.Text = ToTIME(nScd, False)
         If wcb Then
-            wdh(False)
+            F작업모드(False)
             If cfg숫자("인쇄시에 화면보여주기", "0", "") = 0 Then wcv.MdiParent = n메인폼
             wcv.Show()
         End If

@@ -7,7 +7,7 @@ Partial Public Class ILGEPR
     ''' </summary>
     Dim wca As Integer
     ''' <summary>
-    ''' Set to True only at the very end of wdj, so it stays unchanged when wdj exits early.
+    ''' Set to True only at the very end of F매출이익리스트, so it stays unchanged when F매출이익리스트 exits early.
     ''' </summary>
     Dim wcb As Boolean
     Dim wcd As String
@@ -25,7 +25,7 @@ Partial Public Class ILGEPR
     ''' Sets up titles and the column layout in wcv, then fills one sheet per day that has matching
     ''' rows, with a totals step after each sheet.
     ''' </summary>
-    Private Sub wdj()
+    Private Sub F매출이익리스트()
         ' Nothing is built unless 매크로 returns True for this code.
         If 매크로(9732) = False Then Exit Sub
         If MDAY1 = wcd Then
@@ -60,9 +60,9 @@ Partial Public Class ILGEPR
         If cfgRead(f, "", "") <> "" Then wcv.Text = TRIM(cfgRead(f, "", "")) Else wcv.Text = "매출이익리스트.889"
         wcv.Title = wcv.Text                     '출력시 타이틀
         Dim ILSu As Integer = Val(SUBS(Fa, 1, 2))
-        ' When the selection fails CHK_FORM, the cursor is restored and wdh(False) is called
+        ' When the selection fails CHK_FORM, the cursor is restored and F작업모드(False) is called
         ' before leaving.
-        If CHK_FORM(ILSu, ae.GetUpperBound(0), Fa, "") = False Then Cursor = Cursors.Arrow : wdh(False) : Exit Sub
+        If CHK_FORM(ILSu, ae.GetUpperBound(0), Fa, "") = False Then Cursor = Cursors.Arrow : F작업모드(False) : Exit Sub
         ' Per column: 0 field name, 1 length, 2 header, 3 code, 4 catalogue index minus one.
         ReDim wcv.spFIELD(ILSu - 1, 4)
         Dim idx, FIndex As Integer
@@ -83,7 +83,7 @@ Partial Public Class ILGEPR
         Using conMy As New OleDb.OleDbConnection(ConnStr)
         conMy.Open()
         ' If the slips cannot be read, the method leaves before any sheet is filled.
-        If F전표읽기(conMy, True) = False Then Cursor = Cursors.Arrow : wdh(False) : Exit Sub
+        If F전표읽기(conMy, True) = False Then Cursor = Cursors.Arrow : F작업모드(False) : Exit Sub
         Dim jj, kk, ZCODE, ZQTY, ZCHECK, GURAE As Integer
         Dim ZNAME, ss, CASH As String
         Dim COST, iSAEOP As Integer
@@ -271,7 +271,7 @@ Partial Public Class ILGEPR
 #Region " Windows 폼 디자이너에서 생성된 코드 "
 #End Region
     ''' <summary>
-    ''' Print form holding the spreadsheet, the column layout and the sheet titles that wdj fills.
+    ''' Print form holding the spreadsheet, the column layout and the sheet titles that F매출이익리스트 fills.
     ''' </summary>
     Dim wcv As frmPRINT
 End Class
