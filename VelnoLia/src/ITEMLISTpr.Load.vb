@@ -8,7 +8,7 @@ Partial Public Class ITEMLISTpr
     ''' Lets the user choose a report type, a customer or supplier, branches and print options, then
     ''' prints on a background thread while a timer polls its progress. The print click locks the
     ''' option controls through F버튼설정(True), creates the frmPRINT held in yjn and starts thread yiq
-    ''' running ykd. Each Timer1 tick reads yir to move the progress bar and elapsed time; once yis
+    ''' running F재고보고서. Each Timer1 tick reads yir to move the progress bar and elapsed time; once yis
     ''' is True it unlocks the controls and shows yjn. The options travel as one 11-character
     ''' string, each checkbox as "I" or "N" plus a two-digit sort index at positions 8–9. It is read
     ''' on load and written back on close only when it changed.
@@ -107,7 +107,7 @@ Partial Public Class ITEMLISTpr
 
         yjo.F지점준비(lst지점, rd본사, rd지점, rd본지점, Tab지점, gb본지점선택)
 
-        ' Setting a radio here fires yka, which sets the window title and may rewrite yin; any
+        ' Setting a radio here fires rd재고보고서_CheckedChanged, which sets the window title and may rewrite yin; any
         ' value other than 4 or 5 selects the shortage report.
         Select Case yin
             Case 4 : rd재고보고서.Checked = True
@@ -136,7 +136,7 @@ Partial Public Class ITEMLISTpr
         Me.lst지점.ListViewItemSorter = New VelnoLia.util.ListViewItemComparer(e.Column)
         Me.lst지점.Sort()
     End Sub
-    Private Sub yjv(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
         yjw()
         Dim nowSEC As Integer = util.ToSECOND(Now)
         ' Elapsed seconds since yit, e.g. a start at 36000 and a tick at 36075 shows 75 seconds.
@@ -197,18 +197,18 @@ Partial Public Class ITEMLISTpr
         yjw()
 
     End Sub
-    Private Sub yjy(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
+    Private Sub tb거래처_KeyUp(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
 
         ' Key code 13 is Enter, which runs the same lookup as the button.
         If b.KeyValue = 13 Then
             b.Handled = True
             yje = False
-            yjz(a, b)
+            bt거래처_Click(a, b)
 
         End If
 
     End Sub
-    Private Sub yjz(ByVal a As Object, ByVal b As EventArgs) Handles bt거래처.Click
+    Private Sub bt거래처_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt거래처.Click
         If cfg모드백업중복실행 Then Exit Sub
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Dim fARR() As String
@@ -233,7 +233,7 @@ Partial Public Class ITEMLISTpr
     ''' Maps the report radio to yin and the window title: 4 for stock, 5 for price list, 26 for
     ''' shortage.
     ''' </summary>
-    Private Sub yka(ByVal a As Object, ByVal b As EventArgs) Handles rd재고보고서.CheckedChanged, rd가격표.CheckedChanged, rd부족재고보고서.CheckedChanged
+    Private Sub rd재고보고서_CheckedChanged(ByVal a As Object, ByVal b As EventArgs) Handles rd재고보고서.CheckedChanged, rd가격표.CheckedChanged, rd부족재고보고서.CheckedChanged
         If rd재고보고서.Checked Then
             Text = "매장잔여유효기간 보고서"
             yin = 4
@@ -245,7 +245,7 @@ Partial Public Class ITEMLISTpr
             yin = 26
         End If
     End Sub
-    Private Sub ykb(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
+    Private Sub bt종료_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
         ' The button text is the state: "종료(&X)" closes the form, while the stop text means a
         ' print is running and must be aborted first.
         If bt종료.Text.Trim = "종료(&X)" Then
@@ -256,7 +256,7 @@ Partial Public Class ITEMLISTpr
             F버튼설정(False)
         End If
     End Sub
-    Private Sub ykc(ByVal a As Object, ByVal b As EventArgs) Handles bt인쇄.Click
+    Private Sub bt인쇄_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt인쇄.Click
         If cfg모드백업중복실행 Then Exit Sub
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' A failed JEGOCHECK restores the cursor and returns before any thread or print window is
@@ -274,7 +274,7 @@ Partial Public Class ITEMLISTpr
         yjn = New frmPRINT()
         ' Registers the print window in al독립폼 together with an empty text.
         al독립폼.Add(New Object() {yjn, ""}) '//사용하는 곳별로 다르게 text을 전달함
-        yiq = New System.Threading.Thread(AddressOf ykd)
+        yiq = New System.Threading.Thread(AddressOf F재고보고서)
         yiq.Start()
 
     End Sub

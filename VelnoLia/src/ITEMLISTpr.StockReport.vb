@@ -12,7 +12,7 @@ Partial Public Class ITEMLISTpr
     ''' flagged in 삭제체크P are removed, totals are added by P합계표시, and yis is set only when the run
     ''' reaches its end with rows left.
     ''' </summary>
-    Private Sub ykd()
+    Private Sub F재고보고서()
 
         ' These hold stock, book and available quantities divided by 소요량. They are reset for each
         ' item, set only when its 소요량 is positive, and feed the 재고박스, 장부박스 and 가용박스 columns.
