@@ -18,7 +18,7 @@ Partial Public Class Tio전표찾기
     Dim apam As Integer
     ''' <summary>
     ''' apam and apan keep the employee and customer ids picked in the lookup dialogs; the change
-    ''' buttons later pass them to apbt and apbv.
+    ''' buttons later pass them to F사원변경 and F거래처변경.
     ''' </summary>
     Dim apan As Integer
 
@@ -321,43 +321,43 @@ Partial Public Class Tio전표찾기
     End Sub
 
     ''' <summary>
-    ''' Each change button first passes apcx, the permission and date check, then applies its change
+    ''' Each change button first passes F변경가능검사, the permission and date check, then applies its change
     ''' to the listed vouchers and reloads the grid through bt검색_Click.
     ''' </summary>
     Private Sub bt거래처변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처변경.Click
-        If Not apcx(True) Then Exit Sub
+        If Not F변경가능검사(True) Then Exit Sub
 
         ' apan is whatever the last customer lookup returned, which can be 0 when that lookup
         ' picked nothing.
-        apbv(apan, tb거래처.Text)
+        F거래처변경(apan, tb거래처.Text)
         bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt날짜변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt날짜변경.Click
-        If Not apcx(True) Then Exit Sub
+        If Not F변경가능검사(True) Then Exit Sub
 
-        apbi(dt변경일자.Value)
+        F날짜변경(dt변경일자.Value)
         bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt날짜복사_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt날짜복사.Click
-        If Not apcx(True) Then Exit Sub
+        If Not F변경가능검사(True) Then Exit Sub
 
         apbj(dt변경일자.Value)
         bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt사원변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt사원변경.Click
-        If Not apcx(True) Then Exit Sub
+        If Not F변경가능검사(True) Then Exit Sub
 
-        apbt(apam, tb사원.Text)
+        F사원변경(apam, tb사원.Text)
         bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt사원삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt사원삭제.Click
-        If Not apcx(True) Then Exit Sub
+        If Not F변경가능검사(True) Then Exit Sub
 
-        apbu()
+        F사원삭제()
         bt검색_Click(sender, e)
     End Sub
 
@@ -367,7 +367,7 @@ Partial Public Class Tio전표찾기
     ''' 3rd, 4th and 5th; if dt2 is before dt1, only dt1 is checked, because the loop tests the end
     ''' only after the first day.
     ''' </summary>
-    Private Function apcx(ByVal a As Boolean) As Boolean
+    Private Function F변경가능검사(ByVal a As Boolean) As Boolean
         Dim conn As OleDb.OleDbConnection
         Dim i날짜 As Date
         If a AndAlso chkPass("일보내역", 81) = False Then MsgBox("실행권한이 없으므로 사용할수 없습니다.", MsgBoxStyle.Critical, "오류") : Return False

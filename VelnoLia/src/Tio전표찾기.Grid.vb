@@ -2,7 +2,7 @@ Partial Public Class Tio전표찾기
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Saved window layout, trimmed of trailing blanks; an empty value makes apav fall back to the
+    ''' Saved window layout, trimmed of trailing blanks; an empty value makes F그리드정의 fall back to the
     ''' default type.
     ''' </summary>
     Dim apak As String
@@ -11,14 +11,14 @@ Partial Public Class Tio전표찾기
     ''' default widths and options, the check-box columns, the skin and the protection settings, in
     ''' that order.
     ''' </summary>
-    Private Sub apav()
+    Private Sub F그리드정의()
 
         Dim i As Integer, j As Integer
         Dim 옵션 As String, 폭설정 As String
         '
         Dim fs As Array = FreeFormUtil.F050_전표찾기()
         ' The template's first two characters give the column count; a zero or non-numeric count
-        ' makes apav use the built-in template fs(0, 0) instead.
+        ' makes F그리드정의 use the built-in template fs(0, 0) instead.
         Dim templ = cfgRead("010품목", fs(0, 0), "")
         If drVAL(SUBS(templ, 1, 2), True) = 0 Then templ = fs(0, 0)
         Dim 열 = CInt(drVAL(SUBS(templ, 1, 2), True))

@@ -104,7 +104,7 @@ Partial Public Class Tio전표찾기
         cb정렬.DataSource = New String() {"", "", "", config.SaName(""), "", "", ""}
         ctm날짜거래처사원변경.Text = "" & config.SaName("") & ""
         rd사원변경삭제.Text = config.SaName("") & ""
-        apav()
+        F그리드정의()
         CType(Fp, System.Windows.Forms.Control).ContextMenu = ContextMenu1
         util.fpSpread폰트(Fp, fps, "", "")
         ' Both pickers start on the same date, so the first range covers a single day.

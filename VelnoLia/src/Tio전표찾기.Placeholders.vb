@@ -41,13 +41,13 @@ Partial Public Class Tio전표찾기
     ''' deleted slip and the remote send: their SQL is not in the sources, so they change nothing
     ''' (the remote send reports failure).
     ''' </summary>
-    Private Sub apbv(ByVal nCust As Integer, ByVal sCustName As String)
+    Private Sub F거래처변경(ByVal nCust As Integer, ByVal sCustName As String)
     End Sub
-    Private Sub apbi(ByVal a연월일 As Date)
+    Private Sub F날짜변경(ByVal a연월일 As Date)
     End Sub
-    Private Sub apbt(ByVal nSa As Integer, ByVal sSaName As String)
+    Private Sub F사원변경(ByVal nSa As Integer, ByVal sSaName As String)
     End Sub
-    Private Sub apbu()
+    Private Sub F사원삭제()
     End Sub
     Private Sub Stock(ByVal conn As OleDbConnection, ByVal 전표일자 As String, ByVal 전표번호 As Integer)
     End Sub

@@ -241,12 +241,12 @@ Partial Public Class Tio전표찾기
         f.MinimizeBox = False
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The array has one more slot than there are columns, and it keeps the current widths
-            ' before apav rebuilds the columns.
+            ' before F그리드정의 rebuilds the columns.
             Dim lst(fps.ColumnCount) As Integer
             For EY = 0 To fps.ColumnCount - 1
                 lst(EY) = fps.Columns(EY).Width
             Next
-            apav()
+            F그리드정의()
             ' Widths are restored by column index. A column beyond the saved ones, or one whose
             ' saved width was 0, gets width 50.
             For EY = 0 To fps.Columns.Count - 1
@@ -274,11 +274,11 @@ Partial Public Class Tio전표찾기
             ' The dialog's WORK code picks the change: date (D or S), employee (C), other (K) or
             ' customer (U). Any other code changes nothing.
             Select Case f.WORK
-                Case "D" : apbi(f.dt1.Value)
+                Case "D" : F날짜변경(f.dt1.Value)
                 Case "S" : apbj(f.dt1.Value)
-                Case "C" : apbt(f.mSa, f.tb사원.Text)
-                Case "K" : apbu()
-                Case "U" : apbv(f.mCust, f.tb거래처.Text)
+                Case "C" : F사원변경(f.mSa, f.tb사원.Text)
+                Case "K" : F사원삭제()
+                Case "U" : F거래처변경(f.mCust, f.tb거래처.Text)
             End Select
         End If
     End Sub
