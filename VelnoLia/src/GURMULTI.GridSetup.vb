@@ -4,8 +4,8 @@ Partial Public Class GURMULTI
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Each of these three fields is assigned an fp유틸 in vmj: vll wraps Fp, vlm wraps FpDB, and vln
-    ''' wraps a spread created locally. All three stay Nothing until vmj runs with vkk.일반 True.
+    ''' Each of these three fields is assigned an fp유틸 in F그리드정의: vll wraps Fp, vlm wraps FpDB, and vln
+    ''' wraps a spread created locally. All three stay Nothing until F그리드정의 runs with vkk.일반 True.
     ''' </summary>
     Private vll As fp유틸
     Private vlm As fp유틸
@@ -15,7 +15,7 @@ Partial Public Class GURMULTI
     ''' The whole setup runs only when vkk.일반 is True. Otherwise nothing is defined or styled, and
     ''' later use of vll, vlm or vln meets Nothing.
     ''' </summary>
-    Private Sub vmj()
+    Private Sub F그리드정의()
         If vkk.일반 = True Then
             Dim valCheck As FarPoint.Win.Spread.CellType.CheckBoxCellType
             ' kp and ks are locals that never go onto the form. The sheet is added before the fp유틸

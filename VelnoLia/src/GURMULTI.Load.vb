@@ -117,7 +117,7 @@ Partial Public Class GURMULTI
                 F버튼색상처리(Me.BackColor, New Button() {bt거래처, bt검색, bt사원, bt인쇄, bt취소, bt환경})
             End If
 
-            vmj()
+            F그리드정의()
             fp품목 = vll : fp전표유틸 = vln
             FpS전표.DefaultStyle.CellType = TxtCell
             FpS전표.ColumnCount = fp전표유틸.fpS.ColumnCount

@@ -17,7 +17,7 @@ Partial Public Class GURMULTI
 	Dim vlz As Boolean
 	
 	'날짜
-    Private Sub vmw(ByRef ParamSeq As Integer, ByRef nD行 As Integer, ByRef ParamDate As Integer, ByRef co As Integer, ByVal ParamConn As OleDbConnection)
+    Private Sub F행추가(ByRef ParamSeq As Integer, ByRef nD行 As Integer, ByRef ParamDate As Integer, ByRef co As Integer, ByVal ParamConn As OleDbConnection)
 		co = 1
 		' The counter is raised before use, so a caller starting at 0 gets 1 on the first row, and
 		' the new value goes back through ByRef.
@@ -32,7 +32,7 @@ Partial Public Class GURMULTI
 		
 	End Sub
 	
-    Private Sub vmx(ByVal ParamFirstPar As Integer)
+    Private Sub F페이지소계(ByVal ParamFirstPar As Integer)
 		Dim nD行 As Integer
 		Dim 전판매가총계 As Decimal
 		Dim 판매가누계 As Decimal

@@ -4,7 +4,7 @@ Partial Public Class GURMULTI
     ''' <summary>
     ''' Lays out one trade, taken from grid row RM of FpS, as printable statement lines in FpsDB,
     ''' and optionally as one FpS전표 row per item. Each page's lines sit on a single FpsDB row,
-    ''' nDBROW, in columns whose names carry the line number from util.PSTR(nTotRow). vmw is called
+    ''' nDBROW, in columns whose names carry the line number from util.PSTR(nTotRow). F행추가 is called
     ''' with the page, DB-row and line counters whenever the line count passes initLine. The item
     ''' loop fills the running totals vlt to vly, nGUMTOT and n매출할인금액. The payment rows from vlp
     ''' follow, then every row added since nSAV_TOTROW gets the shared header and footer columns,
@@ -75,7 +75,7 @@ Partial Public Class GURMULTI
                     End Select
 
                 End If
-                ' initLine is the number of item lines a page may hold before vmw is called again.
+                ' initLine is the number of item lines a page may hold before F행추가 is called again.
                 initLine = MainUt.GPR_PageLine()
 
                 ' The If(...,1,0) = 0 form makes nPRJANKB true when the paid-VIP condition fails.
@@ -167,9 +167,9 @@ Partial Public Class GURMULTI
                         End If
                     End If
 
-                    ' The first item always goes through vmw, so a page row exists before any
+                    ' The first item always goes through F행추가, so a page row exists before any
                     ' column is written.
-                    If nTotRow > initLine Or nTGIRO = 0 Then Call vmw(nPAGE, nDBROW, RM, nTotRow, conn)
+                    If nTotRow > initLine Or nTGIRO = 0 Then Call F행추가(nPAGE, nDBROW, RM, nTotRow, conn)
                     ' Each line's amount (nTEXP + nTEXP1) is summed by the trade's 구분 code. For
                     ' example, with codes 1, 3, 19 and 22, an amount of 1100 with quantity -2 and
                     ' nRECKB 0 adds 1100 to vlt, -1100 to vlv and 1100 to vlx.
@@ -207,7 +207,7 @@ Partial Public Class GURMULTI
                             FpsDB.Cells(nDBROW, vlm.pos("입금행잔액" & util.PSTR(nTotRow), True, True)).Text = util.TRA(nTSAM, config.xxPICEA, "", -1, -1)
                             nCHONG = 0 : nChong_geum = 0 : nTSAM = 0
                             nTotRow += 1
-                            If nTotRow > initLine Then Call vmw(nPAGE, nDBROW, RM, nTotRow, conn)
+                            If nTotRow > initLine Then Call F행추가(nPAGE, nDBROW, RM, nTotRow, conn)
                             cWrite = cTTR
                         End If
 
@@ -353,7 +353,7 @@ skp:
                 ' here on a fresh line, with a page break if needed.
                 If n입금행 = 6 Then  '' 입금행
                     nTotRow += 1
-                    If nTotRow > initLine Then Call vmw(nPAGE, nDBROW, RM, nTotRow, conn)
+                    If nTotRow > initLine Then Call F행추가(nPAGE, nDBROW, RM, nTotRow, conn)
 
                     FpsDB.Cells(nDBROW, vlm.pos("입금행적요" & util.PSTR(nTotRow), True, True)).Text = "  " & cWrite & " 입금에서"
                     FpsDB.Cells(nDBROW, vlm.pos("입금행수량" & util.PSTR(nTotRow), True, True)).Text = util.TRA(nCHONG, config.xxPICEA, "", -1, -1)
@@ -380,7 +380,7 @@ skp:
 
                     nTotRow += 1
                     If nTotRow > initLine Then
-                        Call vmw(nPAGE, nDBROW, RM, nTotRow, conn)
+                        Call F행추가(nPAGE, nDBROW, RM, nTotRow, conn)
                     End If
                     n0거래구분 = vlp(nTGIRO)(0)
 
@@ -524,9 +524,9 @@ skp:
                     Next
                 End If
 
-                ' Page subtotals are added by vmx starting at this trade's first row, only when
+                ' Page subtotals are added by F페이지소계 starting at this trade's first row, only when
                 ' cfgGPAGESOGE is positive.
-                If config.cfgGPAGESOGE > 0 Then Call vmx(nSAV_TOTROW)
+                If config.cfgGPAGESOGE > 0 Then Call F페이지소계(nSAV_TOTROW)
 
                 ' This pass runs over every FpsDB row from zero, not only this trade's rows, using
                 ' the final page count.
