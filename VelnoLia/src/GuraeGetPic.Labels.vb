@@ -7,7 +7,7 @@ Partial Public Class GuraeGetPic
     ''' validates it. It then builds a field table in fp유틸, loads the user's renamed captions, and
     ''' copies each non-empty caption onto the button whose paired field name matches.
     ''' </summary>
-    Private Sub tqy()
+    Private Sub F필드명표시()
         ' Each entry is a two-element array: the button at index 0 and, at index 1, the field name
         ' compared against column 0 of spFIELD.
         Dim labelButtons As New ArrayList
@@ -112,7 +112,7 @@ Partial Public Class GuraeGetPic
         Next
 
         ' Runs after the relabel loop so that the combined label uses the renamed captions of 예금주
-        ' and 계좌. Each further call to tqy appends them again.
+        ' and 계좌. Each further call to F필드명표시 appends them again.
         bt통장명.Text = bt통장명.Text & "" & bt예금주.Text & "" & bt계좌.Text
     End Sub
 

@@ -154,9 +154,9 @@ Partial Public Class GuraeGetPic
         Else
             Me.Text = "" & tqh & "" & tqi & ""
         End If
-        tra()
+        초기화1()
         gb직원.Visible = False
-        tqy() : tqz()
+        F필드명표시() : tqz()
         If util.cfg숫자("", "", "") = 1 AndAlso MainUt.F특수업종(11) Then ctm거래관리카드팝업_Click(sender, e)
 
         '거래처 입력화면에서 텍스트가 변경 되었는지 체크

@@ -11,7 +11,7 @@ Partial Public Class GuraeGetPic
 #End Region
 
 	''' <summary>
-	''' Holds the 거래처 rows read by tra; tqe and tqf are separate copies of it made right after the
+	''' Holds the 거래처 rows read by 초기화1; tqe and tqf are separate copies of it made right after the
 	''' load.
 	''' </summary>
 	Private tqc As OleDbCommandBuilder
@@ -19,7 +19,7 @@ Partial Public Class GuraeGetPic
 	Private tqe As DataTable
 	Private tqf As DataTable
 	''' <summary>
-	''' Adapter built by tra for the select on 일련번호 = tqi.
+	''' Adapter built by 초기화1 for the select on 일련번호 = tqi.
 	''' </summary>
 	Private tqg As OleDbDataAdapter
 	''' <summary>
@@ -39,7 +39,7 @@ Partial Public Class GuraeGetPic
 	''' Reads one 거래처 row and copies every column into its control, then sets the 구분 text and the
 	''' picture.
 	''' </summary>
-	Private Sub tra()
+	Private Sub 초기화1()
 		Dim o As New OleDbConnection(config.ConnStr)
 		' The default connection made above is replaced when a multi-connection index is set.
 		If tqj > 0 Then
@@ -144,7 +144,7 @@ Partial Public Class GuraeGetPic
 	''' <summary>
 	''' Passing True locks the form for viewing and False opens it for editing.
 	''' </summary>
-	Private Sub trb(ByVal a As Boolean)
+	Private Sub 입력허용여부(ByVal a As Boolean)
 		tb상호.ReadOnly = a
 		tb관리코드.ReadOnly = a
 		tb대표.ReadOnly = a
@@ -197,7 +197,7 @@ Partial Public Class GuraeGetPic
 	''' <summary>
 	''' Closes the form with a Cancel result.
 	''' </summary>
-	Private Sub trc(ByVal a As Object, ByVal b As System.EventArgs) Handles bt취소.Click
+	Private Sub bt취소_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt취소.Click
 		DialogResult = Windows.Forms.DialogResult.Cancel
 		Me.Close()
 		Exit Sub
