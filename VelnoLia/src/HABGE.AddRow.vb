@@ -8,7 +8,7 @@ Partial Public Class HABGE
     ''' the numbering and totals across calls through ByRef arguments.
     ''' </summary>
     Dim vsn As frmPRINT
-    Private Sub vta(ByVal pay As Integer, ByRef NO As Integer, ByVal p1 As Decimal, ByVal p2 As Decimal, ByRef sump1 As Decimal, ByRef sump2 As Decimal)
+    Private Sub F행추가(ByVal pay As Integer, ByRef NO As Integer, ByVal p1 As Decimal, ByVal p2 As Decimal, ByRef sump1 As Decimal, ByRef sump2 As Decimal)
         If MainModule.Password("MSG") Then Exit Sub
         If p1 = 0 And p2 = 0 Then Exit Sub
         ' NO is raised only for rows actually added, so labels stay consecutive.

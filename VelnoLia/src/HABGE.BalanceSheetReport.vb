@@ -406,10 +406,10 @@ Partial Public Class HABGE
         For j = 9 + 1 To nARR_ROW_MAX
             nCHASEONG_INDEX = GURARR인덱스정렬(j)
             strACCOUNT_INFO = drLEFT(GURARR(nCHASEONG_INDEX), 4)
-            ' Only entries whose first two characters are 사업 are passed to vta with their
+            ' Only entries whose first two characters are 사업 are passed to F행추가 with their
             ' base and comparison sums. The running totals are the last two arguments.
             If drLEFT(strACCOUNT_INFO, 2) = "사업" Then
-                Call vta(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkA_TOTAL_TEMP, DkA_TOTAL_NANG_TEMP)
+                Call F행추가(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkA_TOTAL_TEMP, DkA_TOTAL_NANG_TEMP)
             End If
         Next j
         ' nPRINT_ROW is pointed back at the reserved row, so the subtotal lands above whatever
@@ -436,7 +436,7 @@ Partial Public Class HABGE
             nCHASEONG_INDEX = GURARR인덱스정렬(j)
             strACCOUNT_INFO = drLEFT(GURARR(nCHASEONG_INDEX), 4)
             If drLEFT(strACCOUNT_INFO, 2) = "비목" Then
-                Call vta(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkD_TOTAL_TEMP, DkD_TOTAL_NANG_TEMP)
+                Call F행추가(nCHASEONG_INDEX, nSUM, DkSum(nCHASEONG_INDEX, 1), DkSum(nCHASEONG_INDEX, 2), DkD_TOTAL_TEMP, DkD_TOTAL_NANG_TEMP)
             End If
         Next j
         nPRINT_ROW = nGURAR_ROW

@@ -447,7 +447,7 @@ Partial Public Class HABGE
 
         ' Walks the accounts in config.GURARR인덱스정렬 order, starting from position 10. Of the codes
         ' with prefix "34", code "3410" is held aside as sFIRST금액/fFIRST금액, and every other one is
-        ' passed to vta together with m and the s손금/f손금 pair.
+        ' passed to F행추가 together with m and the s손금/f손금 pair.
         For k = 10 To iUB
             lPRINT = config.GURARR인덱스정렬(k)
             sCODE = drLEFT(config.GURARR(lPRINT), 4)
@@ -456,7 +456,7 @@ Partial Public Class HABGE
                     sFIRST금액 = DAE(lPRINT, 1)
                     fFIRST금액 = DAE(lPRINT, 2)
                 Else
-                    vta(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), s손금, f손금)
+                    F행추가(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), s손금, f손금)
                 End If
             End If
         Next
@@ -469,7 +469,7 @@ Partial Public Class HABGE
         vsn.fpS.RowCount += 1
         vsm = vsn.fpS.RowCount - 1
         m += 1
-        ' This row's number is m + 1, using whatever value m holds after the vta calls above.
+        ' This row's number is m + 1, using whatever value m holds after the F행추가 calls above.
         vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "     " & drSTR(m, 2) & "." & MainUt.GURSTR_Int2(173, 6, 16)
         vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(sFIRST금액, config.xxPICGUM, ".")
         vsn.fpS.Cells(번호, vsn.pos("분할금액", True)).Text = TRG(sSUM손금, config.xxPICGUM, ".")
@@ -635,7 +635,7 @@ Partial Public Class HABGE
         vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(JAN4, config.xxPICGUM, ".")
 
         ' Reserves the header row for this section. Items with prefix "39" or "43" are passed to
-        ' vta with the JANXP totals, and the header itself is written at 534.
+        ' F행추가 with the JANXP totals, and the header itself is written at 534.
         JANXP1 = 0
         JANXP2 = 0
         vsn.fpS.RowCount += 1
@@ -647,12 +647,12 @@ Partial Public Class HABGE
             lPRINT = config.GURARR인덱스정렬(k)
             sCODE = drLEFT(config.GURARR(lPRINT), 4)
             If drLEFT(sCODE, 2) = "39" OrElse drLEFT(sCODE, 2) = "43" Then
-                vta(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), JANXP1, JANXP2)
+                F행추가(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), JANXP1, JANXP2)
             End If
-            ' In mode 3 only, prefixes "50" to "65" (compared as strings) are also passed to vta,
+            ' In mode 3 only, prefixes "50" to "65" (compared as strings) are also passed to F행추가,
             ' with separate CH totals that are added in at 536.
             If config.svFACC_JEGO = 3 And (drLEFT(sCODE, 2) >= "50" And drLEFT(sCODE, 2) <= "65") Then
-                vta(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), JANXP1CH, JANXP2CH)
+                F행추가(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), JANXP1CH, JANXP2CH)
             End If
         Next
 
@@ -689,7 +689,7 @@ Partial Public Class HABGE
             lPRINT = config.GURARR인덱스정렬(k)
             sCODE = drLEFT(config.GURARR(lPRINT), 4)
             If drLEFT(sCODE, 2) = "47" Then
-                vta(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), sTHIRD금액, fTHIRD금액)
+                F행추가(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), sTHIRD금액, fTHIRD금액)
             End If
         Next
 
@@ -713,7 +713,7 @@ Partial Public Class HABGE
             lPRINT = config.GURARR인덱스정렬(k)
             sCODE = drLEFT(config.GURARR(lPRINT), 4)
             If drLEFT(sCODE, 2) = "48" Then
-                vta(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), sFORTH금액, fFORTH금액)
+                F행추가(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), sFORTH금액, fFORTH금액)
             End If
         Next
 
@@ -748,7 +748,7 @@ Partial Public Class HABGE
             lPRINT = config.GURARR인덱스정렬(k)
             sCODE = drLEFT(config.GURARR(lPRINT), 4)
             If drLEFT(sCODE, 2) = "36" Then
-                vta(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), sFIFTH금액, fFIFTH금액)
+                F행추가(lPRINT, m, DAE(lPRINT, 1), DAE(lPRINT, 2), sFIFTH금액, fFIFTH금액)
             End If
         Next
 

@@ -1,6 +1,6 @@
 Partial Public Class HABGE
     ''' <summary>
-    ''' The permission gate vta asks before adding a row. No part holds the check it stood for, so it
+    ''' The permission gate F행추가 asks before adding a row. No part holds the check it stood for, so it
     ''' refuses (True = stop): the gate stays in force rather than being waved through.
     ''' </summary>
     Private NotInheritable Class MainModule
