@@ -275,7 +275,7 @@ Partial Public Class ILEST
     ''' Stores the checkbox state through util.cfg as 1 or 0. Changes made while vwr is False are
     ''' not stored.
     ''' </summary>
-    Private Sub vyu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ck납품예정일.CheckedChanged
+    Private Sub ck납품예정일_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ck납품예정일.CheckedChanged
         If vwr = False Then Exit Sub
 
         If ck납품예정일.Checked Then
