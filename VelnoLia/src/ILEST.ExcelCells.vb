@@ -1,7 +1,7 @@
 Partial Public Class ILEST
     Inherits System.Windows.Forms.Form
 
-    Private Sub vym(cmd As System.Data.OleDb.OleDbCommand, table As DataTable, sheetName As String, findText As String, replaceText As String)
+    Private Sub F셀값바꾸기(cmd As System.Data.OleDb.OleDbCommand, table As DataTable, sheetName As String, findText As String, replaceText As String)
         If U(9668) = False Then Exit Sub
 
         replaceText = STRT(replaceText, U(1814950), "")

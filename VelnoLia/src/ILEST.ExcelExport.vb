@@ -34,7 +34,7 @@ Partial Public Class ILEST
         Try
             ' The query is built by placing sheetName between two fixed pieces, and the rows
             ' it returns fill vzTable, which is then passed, together with the command and
-            ' sheet name, to every later vym call.
+            ' sheet name, to every later F셀값바꾸기 call.
             vzSql = xxENV.eaFkVdCf4(1812862) & sheetName & xxENV.eaFkVdCf4(1812896)
             vzAdapter = New System.Data.OleDb.OleDbDataAdapter(vzSql, vzConn)
             vzTable = New System.Data.DataTable
@@ -77,25 +77,25 @@ Partial Public Class ILEST
         End Select
 
         ' The command created at declaration is replaced by one from the open workbook
-        ' connection, and this single command is shared by every vym and vyn call below.
+        ' connection, and this single command is shared by every F셀값바꾸기 and vyn call below.
         vzCmd = vzConn.CreateCommand
 
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813080), vzTitle)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813092), tb건명.Text)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813080), vzTitle)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813092), tb건명.Text)
         ' This value is sent whatever the date display choice is, using the same mDate and
         ' mJunNo pieces as case 1.
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813104), xxENV.eaFkVdCf4(1813120) & STRT(mDate, xxENV.eaFkVdCf4(1813130), "") & xxENV.eaFkVdCf4(1813136) & STRZERO(mJunNo, 3))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813142), vzDateText)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813156), DTOC4(dt납기.Value, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813170), DTOC4(dt유효.Value, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813184), tb납품장소.Text)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813104), xxENV.eaFkVdCf4(1813120) & STRT(mDate, xxENV.eaFkVdCf4(1813130), "") & xxENV.eaFkVdCf4(1813136) & STRZERO(mJunNo, 3))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813142), vzDateText)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813156), DTOC4(dt납기.Value, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813170), DTOC4(dt유효.Value, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813184), tb납품장소.Text)
         ' 지불조건
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813200), TRG(drVAL(tb계약금.Text.Trim, True), xxPICGUM, xxENV.eaFkVdCf4(1813214)).Trim)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813200), TRG(drVAL(tb계약금.Text.Trim, True), xxPICGUM, xxENV.eaFkVdCf4(1813214)).Trim)
         ' Both payment amounts are parsed from their text boxes with drVAL, then formatted
         ' with TRG and the xxPICGUM picture and trimmed.
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813220), TRG(drVAL(tb중도금.Text.Trim, True), xxPICGUM, xxENV.eaFkVdCf4(1813234)).Trim)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813240), tb기타1.Text)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813254), tb기타2.Text)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813220), TRG(drVAL(tb중도금.Text.Trim, True), xxPICGUM, xxENV.eaFkVdCf4(1813234)).Trim)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813240), tb기타1.Text)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813254), tb기타2.Text)
 
         ' A second connection, to the application database, stays open until the end because
         ' the customer, supplier, item and category lookups inside the row loop all read
@@ -105,31 +105,31 @@ Partial Public Class ILEST
         connST02.Open()
         ' The customer fields come from GuraeReadFast keyed by mCust, with one field name per
         ' call; the customer name itself comes from mCustName rather than a lookup.
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813268), Me.mCustName)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813286), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813308), mCust, False, False)) '대표자
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813320), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813340), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813350), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813368), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813378), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813398), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813410), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813428), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813438), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813456), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813468), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813488), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813502), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813522), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813534), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813552), mCust, False, False))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813564), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813586), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813268), Me.mCustName)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813286), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813308), mCust, False, False)) '대표자
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813320), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813340), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813350), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813368), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813378), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813398), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813410), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813428), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813438), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813456), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813468), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813488), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813502), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813522), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813534), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813552), mCust, False, False))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813564), DBUtil.GuraeReadFast(connST02, xxENV.eaFkVdCf4(1813586), mCust, False, False))
         ''보내는 사업자
         If mSa > 0 Then
             ' The supplier fields are sent only when mSa is positive; with mSa at 0 or below,
             ' these five keys receive nothing.
-            Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813600), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813614), mSa, True))
-            Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813626), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813642), mSa, True))
-            Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813652), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813670), mSa, True))
-            Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813682), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813698), mSa, True))
-            Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813710), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813726), mSa, True))
+            Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813600), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813614), mSa, True))
+            Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813626), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813642), mSa, True))
+            Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813652), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813670), mSa, True))
+            Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813682), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813698), mSa, True))
+            Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813710), DBUtil.SaReadFast(connST02, xxENV.eaFkVdCf4(1813726), mSa, True))
         End If
         ' VatUtil.sv공급자대체 is called with fixed arguments, so this value does not depend on the
         ' current document.
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813738), VatUtil.sv공급자대체(xxENV.eaFkVdCf4(1813754), "", "", False, 0))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813776), tb주문번호.Text)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813738), VatUtil.sv공급자대체(xxENV.eaFkVdCf4(1813754), "", "", False, 0))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1813776), tb주문번호.Text)
         ' Rows 1 through GetUpperBound(0) of this two-dimensional array hold a field key in
         ' column 1, and every item row is checked against each key; row 0 is never read.
         Dim vzFields As System.Array = F016_청구서견적서(27, True)
@@ -295,23 +295,23 @@ Partial Public Class ILEST
                         ' The key is the field name wrapped in fixed text, with the grid row
                         ' index plus one, so grid row 4 gives 5; rows without items leave gaps
                         ' in the numbering rather than shifting later blocks.
-                        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814768) & vzKey & (vzRow + 1) & xxENV.eaFkVdCf4(1814774), vzValue)
+                        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814768) & vzKey & (vzRow + 1) & xxENV.eaFkVdCf4(1814774), vzValue)
                     End If
                 Next
             End If
         Next
         ' vzLastRow + 2 is the row number right after the last item block, so a last item on
         ' grid row 7 (number 8) puts this fixed text at 9; with no items it lands at 2.
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814780) & (vzLastRow + 2) & xxENV.eaFkVdCf4(1814790), xxENV.eaFkVdCf4(1814796))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814780) & (vzLastRow + 2) & xxENV.eaFkVdCf4(1814790), xxENV.eaFkVdCf4(1814796))
         ' The totals gathered in the loop are formatted with TRG and xxPICGUM and trimmed.
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814828), TRG(sumQty, xxPICGUM, xxENV.eaFkVdCf4(1814840)).Trim)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814846), TRG(sumAmt, xxPICGUM, xxENV.eaFkVdCf4(1814862)).Trim)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814868), TRG(sumVat, xxPICGUM, xxENV.eaFkVdCf4(1814882)).Trim)
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814888), TRG(sumAmt + sumVat, xxPICGUM, xxENV.eaFkVdCf4(1814904)).Trim)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814828), TRG(sumQty, xxPICGUM, xxENV.eaFkVdCf4(1814840)).Trim)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814846), TRG(sumAmt, xxPICGUM, xxENV.eaFkVdCf4(1814862)).Trim)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814868), TRG(sumVat, xxPICGUM, xxENV.eaFkVdCf4(1814882)).Trim)
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814888), TRG(sumAmt + sumVat, xxPICGUM, xxENV.eaFkVdCf4(1814904)).Trim)
         ' The same grand total of amount plus VAT is written out in words by Number2Hangle
         ' under two separate keys.
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814910), Number2Hangle(sumAmt + sumVat))
-        Call vym(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814930), Number2Hangle(sumAmt + sumVat))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814910), Number2Hangle(sumAmt + sumVat))
+        Call F셀값바꾸기(vzCmd, vzTable, sheetName, xxENV.eaFkVdCf4(1814930), Number2Hangle(sumAmt + sumVat))
         ' vyn is called once, last, with the same command, table and sheet name after all
         ' values have been passed.
         Call vyn(vzCmd, vzTable, sheetName)

@@ -150,7 +150,7 @@ Partial Public Class ILEST
     ''' <summary>
     ''' Each call adds one row and writes the two texts into columns 0 and 1 of the new last row.
     ''' </summary>
-    Private Sub vyd(ByVal sht As SheetView, ByVal input1 As String, ByVal input2 As String)
+    Private Sub F행추가(ByVal sht As SheetView, ByVal input1 As String, ByVal input2 As String)
         sht.RowCount += 1
         sht.Cells(sht.RowCount - 1, 0).Text = input1
         sht.Cells(sht.RowCount - 1, 1).Text = input2

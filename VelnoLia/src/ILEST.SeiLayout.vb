@@ -6,7 +6,7 @@ Partial Public Class ILEST
 
     '==========================================================================================
     Private Sub F세이()
-        ' frmPRINT is never shown here. Its fpS sheet receives the named values passed to vyd
+        ' frmPRINT is never shown here. Its fpS sheet receives the named values passed to F행추가
         ' throughout the method, and its spread is saved to XML at the end.
         Dim frmPRINT As New frmPRINT
         Dim fpE As FarPoint.Win.Spread.SheetView
@@ -23,7 +23,7 @@ Partial Public Class ILEST
         Dim 순번카운터 As Integer = 0
         Dim 자유규격1, 자유규격2 As String
 
-        ' Clears fpS to two text columns and no rows so that the vyd values from this run start on
+        ' Clears fpS to two text columns and no rows so that the F행추가 values from this run start on
         ' an empty sheet.
         With frmPRINT.fpS
             .ColumnCount = 2
@@ -64,9 +64,9 @@ Partial Public Class ILEST
         vxk.Text = 제목 & " by " & Me.mCustName & " (" & STRT(Me.mDate, "-", "") & " - " & STRZERO(Me.mJunNo, 3)
         vxk.Title = vxk.Text
 
-        vyd(frmPRINT.fpS, "양식여백", vxk.MeText양식여백)
-        vyd(frmPRINT.fpS, "그리드명", vxk.Text)
-        vyd(frmPRINT.fpS, "제목", vxk.Title)
+        F행추가(frmPRINT.fpS, "양식여백", vxk.MeText양식여백)
+        F행추가(frmPRINT.fpS, "그리드명", vxk.Text)
+        F행추가(frmPRINT.fpS, "제목", vxk.Title)
 
         열수 = CInt(Microsoft.VisualBasic.Val(SUBS(cfgID, 1, 2)))
         ' CHK_FORM checks the column count against ar's upper bound. On failure the method returns
@@ -132,7 +132,7 @@ Partial Public Class ILEST
             Me.myFps.Cells(0, 0).Text = STRT(tb제목.Text, "제목=", "")
         End If
 
-        vyd(frmPRINT.fpS, "제목명", myFps.Cells(0, 0).Text)
+        F행추가(frmPRINT.fpS, "제목명", myFps.Cells(0, 0).Text)
 
         ' Row 0 spans the full width. In rows 2–7 a left block covers columns 0–3 and a right
         ' block covers the rest. With 9 columns the right block spans 5.
@@ -149,7 +149,7 @@ Partial Public Class ILEST
         ' The contact text from vyr is sent as 담당자. The same key is sent again after the
         ' connection opens, this time with the vys result.
         myFps.Cells(2, 0).Text = vyr()
-        vyd(frmPRINT.fpS, "담당자", myFps.Cells(2, 0).Text)
+        F행추가(frmPRINT.fpS, "담당자", myFps.Cells(2, 0).Text)
 
         myFps.Cells(2, 4).Font = myFps.Cells(2, 0).Font
 
@@ -176,7 +176,7 @@ Partial Public Class ILEST
                 vxk.is인쇄일시표시 = False
         End Select
 
-        vyd(frmPRINT.fpS, "일자", myFps.Cells(2, 4).Text)
+        F행추가(frmPRINT.fpS, "일자", myFps.Cells(2, 4).Text)
 
         ' A top border spans the whole of row 3, above the recipient line.
         myFps.Cells(3, 0, 3, myFps.ColumnCount - 1).Border =
@@ -186,7 +186,7 @@ Partial Public Class ILEST
 
         ' Row 3 carries the customer name followed by 귀중.
         myFps.Cells(3, 0).Text = Me.mCustName & " 귀중"
-        vyd(frmPRINT.fpS, "거래처", myFps.Cells(3, 0).Text)
+        F행추가(frmPRINT.fpS, "거래처", myFps.Cells(3, 0).Text)
 
         ' With a title present, the text before "주문" becomes the orderer name. If drAT returns 4
         ' for "ABC주문서", SUBS keeps "ABC". Without a match, drLEFT drops one character from the
@@ -206,7 +206,7 @@ Partial Public Class ILEST
             ' With no title, InWork takes the place of the orderer name.
             myFps.Cells(7, 0).Text = "아래와 같이 " & InWork & "주문드립니다. 확인후 보내주시기 바랍니다."
         End If
-        vyd(frmPRINT.fpS, "비고", myFps.Cells(7, 0).Text)
+        F행추가(frmPRINT.fpS, "비고", myFps.Cells(7, 0).Text)
 
         ' Fonts are applied only after every header text has been set.
         F견적서청구서폰트(myFps, 0, False)
@@ -230,7 +230,7 @@ Partial Public Class ILEST
 
             ' The value sent to frmPRINT is read straight from spFIELD항목변경, even when the shown
             ' title comes from spFIELD.
-            vyd(frmPRINT.fpS, "컬럼" & tR, vxk.spFIELD항목변경(tR))
+            F행추가(frmPRINT.fpS, "컬럼" & tR, vxk.spFIELD항목변경(tR))
             myFps.Cells(8, tR).BackColor = Color.WhiteSmoke
             myFps.Cells(8, tR).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Next
@@ -262,8 +262,8 @@ Partial Public Class ILEST
         ' with the phone number.
         vxk.c팩스번호 = GuraeRead("FAX", mCust, False, False)
 
-        vyd(frmPRINT.fpS, "팩스", vxk.c팩스번호)
-        vyd(frmPRINT.fpS, "전화", GuraeRead("전화", mCust, False, False))
+        F행추가(frmPRINT.fpS, "팩스", vxk.c팩스번호)
+        F행추가(frmPRINT.fpS, "전화", GuraeRead("전화", mCust, False, False))
 
         ' The connection opens only after every early exit. The item lookups in the loop use it,
         ' and it is closed right after the loop.
@@ -273,7 +273,7 @@ Partial Public Class ILEST
 
         Dim 송장담당자 As String : 송장담당자 = vys(WorkDBCon)
 
-        vyd(frmPRINT.fpS, "담당자", 송장담당자)
+        F행추가(frmPRINT.fpS, "담당자", 송장담당자)
 
         ' A detached spread receives a copy of Fps전표. Any sort is applied to that copy's sheet,
         ' not to the voucher grid itself.
@@ -364,7 +364,7 @@ Partial Public Class ILEST
                     TOTAL_gum2 = TOTAL_gum2 + Ea5
             End Select
 
-            ' Only rows with an item number become print rows. i counts them for the vyd keys and
+            ' Only rows with an item number become print rows. i counts them for the F행추가 keys and
             ' for 전체행수.
             If 품목번호 > 0 Then
                 i = i + 1
@@ -538,7 +538,7 @@ Partial Public Class ILEST
                         End Select
                         ' Each printed cell is also sent to frmPRINT under 컬럼, then STRZERO(i, 3),
                         ' then the key. Cells with no matching key are sent as they were left.
-                        vyd(frmPRINT.fpS, "컬럼" & STRZERO(i, 3) & spT, vxk.fp.Sheets(0).Cells(row, fct).Text)
+                        F행추가(frmPRINT.fpS, "컬럼" & STRZERO(i, 3) & spT, vxk.fp.Sheets(0).Cells(row, fct).Text)
                     Next
                 End With
             End If
@@ -590,9 +590,9 @@ Partial Public Class ILEST
                     .Cells(5, 0).Text = "총 수 량 )(통) :  " & TRG(0, config.xxPICGUM) & " 통 (VAT포함)"
                     .Cells(6, 0).Text = "총 마대통 )(통) :  " & TRG(0, config.xxPICGUM) & " 통 (VAT포함)"
                 End If
-                vyd(frmPRINT.fpS, "총금액", .Cells(4, 0).Text)
-                vyd(frmPRINT.fpS, "총수량", .Cells(5, 0).Text)
-                vyd(frmPRINT.fpS, "총마대", .Cells(6, 0).Text)
+                F행추가(frmPRINT.fpS, "총금액", .Cells(4, 0).Text)
+                F행추가(frmPRINT.fpS, "총수량", .Cells(5, 0).Text)
+                F행추가(frmPRINT.fpS, "총마대", .Cells(6, 0).Text)
             End If
         End With
 
@@ -608,8 +608,8 @@ Partial Public Class ILEST
         End If
 
         ' Sends the number of printed item rows and the layout's column count.
-        vyd(frmPRINT.fpS, "전체행수", i)
-        vyd(frmPRINT.fpS, "전체열수", myFps.ColumnCount)
+        F행추가(frmPRINT.fpS, "전체행수", i)
+        F행추가(frmPRINT.fpS, "전체열수", myFps.ColumnCount)
 
         ' The file is written with a relative name, so it lands in the process's current
         ' directory.
