@@ -2,12 +2,12 @@ Partial Public Class ILGEPR
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Late-bound controls that wdo recolours on every check change, blue when Checked and black
+    ''' Late-bound controls that rd매출이익리스트_CheckedChanged recolours on every check change, blue when Checked and black
     ''' otherwise, so each element must expose Checked and ForeColor.
     ''' </summary>
     Dim wbw() As Object
     ''' <summary>
-    ''' Gate read by wdo and cb간이이익법_SelectedIndexChanged: while it is False, their change events return at once, so setting
+    ''' Gate read by rd매출이익리스트_CheckedChanged and cb간이이익법_SelectedIndexChanged: while it is False, their change events return at once, so setting
     ''' controls from code does not write settings or show messages.
     ''' </summary>
     Dim wby As Boolean
@@ -353,7 +353,7 @@ Partial Public Class ILGEPR
         Return ret
     End Function
 
-    Private Sub wdo(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub rd매출이익리스트_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
                 Handles rd매출이익리스트.CheckedChanged, _
                         rd일계표.CheckedChanged, _
                         rd자금출납부.CheckedChanged, _
