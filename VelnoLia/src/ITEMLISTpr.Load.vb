@@ -137,7 +137,7 @@ Partial Public Class ITEMLISTpr
         Me.lst지점.Sort()
     End Sub
     Private Sub Timer1_Tick(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
-        yjw()
+        F진행표시()
         Dim nowSEC As Integer = util.ToSECOND(Now)
         ' Elapsed seconds since yit, e.g. a start at 36000 and a tick at 36075 shows 75 seconds.
         Dim GapSEC As Integer = nowSEC - yit
@@ -150,7 +150,7 @@ Partial Public Class ITEMLISTpr
             yjn.Show()
         End If
     End Sub
-    Private Sub yjw()
+    Private Sub F진행표시()
         ' Updates only when a maximum is set and yir is not past it, e.g. yir 30 of 120 shows 25%.
         If PBar1.Maximum > 0 And yir <= PBar1.Maximum Then
             PBar1.Value = yir
@@ -194,7 +194,7 @@ Partial Public Class ITEMLISTpr
         End If
         ' Resets the progress count to 0 and redraws the bar at once.
         yir = Nothing
-        yjw()
+        F진행표시()
 
     End Sub
     Private Sub tb거래처_KeyUp(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
