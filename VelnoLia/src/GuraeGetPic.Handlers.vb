@@ -361,14 +361,14 @@ Partial Public Class GuraeGetPic
 
     Private Sub ctm관리카드_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm관리카드.Click
         ' The three card dialogs below follow one pattern. Each gets tqh and tqe; only an OK
-        ' result runs tpz_KeyUp, with the menu item as sender. The cursor is restored afterwards.
+        ' result runs bt저장_Click, with the menu item as sender. The cursor is restored afterwards.
         Me.Cursor = Cursors.WaitCursor
         Dim outCLS As New ValraTraCredit
         outCLS.pWORK = tqh
         outCLS.dt거래처 = tqe
 
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
-            tpz_KeyUp(sender, e)
+            bt저장_Click(sender, e)
         End If
         outCLS.Dispose()
         Me.Cursor = Cursors.Arrow
@@ -380,7 +380,7 @@ Partial Public Class GuraeGetPic
         outCLS.pWORK = tqh
         outCLS.dt거래처 = tqe
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
-            tpz_KeyUp(sender, e)
+            bt저장_Click(sender, e)
         End If
         outCLS.Dispose()
         Me.Cursor = Cursors.Arrow
@@ -392,7 +392,7 @@ Partial Public Class GuraeGetPic
         outCLS.pWORK = tqh
         outCLS.dt거래처 = tqe
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
-            tpz_KeyUp(sender, e)
+            bt저장_Click(sender, e)
         End If
         outCLS.Dispose()
         Me.Cursor = Cursors.Arrow

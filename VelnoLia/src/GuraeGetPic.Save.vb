@@ -9,7 +9,7 @@ Partial Public Class GuraeGetPic
 
 
     '************* 버튼 클릭 *************
-    Private Sub tpz_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장.Click
+    Private Sub bt저장_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장.Click
         ' The business number is tested twice through util.IDCHECK, once with False and once with
         ' True as the first argument. Only when both calls fail is the user warned, and answering
         ' Yes lets the save go on anyway.
