@@ -16,7 +16,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
     ''' combo boxes are disabled. Passing False unlocks them all again. The xsh array is handled in
     ''' the same way, one element at a time.
     ''' </summary>
-    Private Sub xto(ByVal a As Boolean)
+    Private Sub 입력허용여부(ByVal a As Boolean)
         tb품명.ReadOnly = a : tb규격.ReadOnly = a : tb관리코드.ReadOnly = a : tb주문코드.ReadOnly = a
         tb단위.ReadOnly = a : tb비고.ReadOnly = a : tb비고2.ReadOnly = a : tb비고3.ReadOnly = a : tb박스입수.ReadOnly = a
         tb박스품목검색.ReadOnly = a : tb적정재고.ReadOnly = a : tb평균매출일.ReadOnly = a : tb여유수량.ReadOnly = a : tbAS재고.ReadOnly = a
@@ -217,7 +217,7 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
             dr이월("년도") = xrs
             xsb.Rows.Add(dr이월)
         End If
-        ' When svFEA_EDIT is 2, the carry-over stock and boxes stay read-only whatever xto set.
+        ' When svFEA_EDIT is 2, the carry-over stock and boxes stay read-only whatever 입력허용여부 set.
         If config.svFEA_EDIT = 2 Then tb이월재고.ReadOnly = True : tb이월박스.ReadOnly = True
         tb이월재고.Text = util.disp수량단가원본값(xsb.Rows(0)("재고"))
         tb이월단가.Text = util.disp수량단가원본값(xsb.Rows(0)("단가"))
