@@ -13,11 +13,11 @@ Partial Public Class clsSetInfo
     Public Sub New()
         Dim ini As New clsModIni(System.IO.Path.Combine(Application.StartupPath, IniFileName))
         Base = ini
-        kfr = ini
+        mSetIni = ini
         mIni = ini
         mIniFile = ini
         Dim crypt As New ClsCrypto
-        kfx = crypt
+        mSetCrypto = crypt
         mCrypt = crypt
     End Sub
 

@@ -7,13 +7,13 @@ Partial Public Class clsSetInfo
             ' The getter turns the stored text into a Boolean by comparing it with one literal.
             ' Only an exact match yields True, and any other text yields False. IIf evaluates both
             ' branches, which costs nothing here because both are constants.
-            Dim sValue As String = CStr(kfr.ReadString("", ""))
+            Dim sValue As String = CStr(mSetIni.ReadString("", ""))
             Return CBool(IIf(sValue = "", True, False))
         End Get
         Set(ByVal value As Boolean)
             ' Writes one of two fixed literals depending on value. Reading the property back maps
             ' that text to a Boolean through the getter's comparison.
-            kfr.WriteString("", "", CStr(IIf(value, "", "")))
+            mSetIni.WriteString("", "", CStr(IIf(value, "", "")))
         End Set
     End Property
 

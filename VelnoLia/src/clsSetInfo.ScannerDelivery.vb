@@ -6,7 +6,7 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property 포인트_거래처별() As Boolean
         Get
-            If kfr.ReadString("그룹", "포인트_거래처별사용") = "거부" Then
+            If mSetIni.ReadString("그룹", "포인트_거래처별사용") = "거부" Then
                 Return False
             Else
                 Return True
@@ -14,7 +14,7 @@ Partial Public Class clsSetInfo
         End Get
         Set(ByVal Value As Boolean)
             ' Stores the words "수락" or "거부" rather than a Boolean. The getter only tests for "거부".
-            kfr.WriteString("그룹", "포인트_거래처별사용", IIf(Value, "수락", "거부"))
+            mSetIni.WriteString("그룹", "포인트_거래처별사용", IIf(Value, "수락", "거부"))
         End Set
     End Property
 
@@ -24,14 +24,14 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property SaveId As Boolean
         Get
-            If kfr.ReadString("보안", "아이디저장") = "설정" Then
+            If mSetIni.ReadString("보안", "아이디저장") = "설정" Then
                 Return True
             Else
                 Return False
             End If
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString("보안", "아이디저장", IIf(Value, "설정", "해제"))
+            mSetIni.WriteString("보안", "아이디저장", IIf(Value, "설정", "해제"))
         End Set
     End Property
 
@@ -40,11 +40,11 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property ID As String
         Get
-            Dim tmp As String = kfr.ReadString("보안", "접속ID")
+            Dim tmp As String = mSetIni.ReadString("보안", "접속ID")
             Return tmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("보안", "접속ID", Value)
+            mSetIni.WriteString("보안", "접속ID", Value)
         End Set
     End Property
 
@@ -57,7 +57,7 @@ Partial Public Class clsSetInfo
         Get
             Dim ret As String = ""
             ' Trimming lets hand-edited entries with stray spaces still match a system port name.
-            ret = kfr.ReadString("바코드스캐너", "스캐너1포트").Trim.ToString
+            ret = mSetIni.ReadString("바코드스캐너", "스캐너1포트").Trim.ToString
             If port_Check(ret) Then
                 Return ret.ToLower()
             Else
@@ -70,11 +70,11 @@ Partial Public Class clsSetInfo
             ' list and returns "com3".
             Dim port = Value.ToLower
             If port_Check(port) Then
-                kfr.WriteString("바코드스캐너", "스캐너1포트", port)
+                mSetIni.WriteString("바코드스캐너", "스캐너1포트", port)
             Else
                 ' A name that is not a present serial port clears the setting instead of keeping
                 ' an unusable value.
-                kfr.WriteString("바코드스캐너", "스캐너1포트", "")
+                mSetIni.WriteString("바코드스캐너", "스캐너1포트", "")
             End If
         End Set
     End Property
@@ -85,7 +85,7 @@ Partial Public Class clsSetInfo
     Public Property Scanner2Port() As String
         Get
             Dim ret As String = ""
-            ret = kfr.ReadString("바코드스캐너", "스캐너2포트").Trim.ToString
+            ret = mSetIni.ReadString("바코드스캐너", "스캐너2포트").Trim.ToString
             If port_Check(ret) Then
                 Return ret.ToLower()
             Else
@@ -95,9 +95,9 @@ Partial Public Class clsSetInfo
         Set(ByVal Value As String)
             Dim port = Value.ToLower
             If port_Check(port) Then
-                kfr.WriteString("바코드스캐너", "스캐너2포트", port)
+                mSetIni.WriteString("바코드스캐너", "스캐너2포트", port)
             Else
-                kfr.WriteString("바코드스캐너", "스캐너2포트", "")
+                mSetIni.WriteString("바코드스캐너", "스캐너2포트", "")
             End If
         End Set
     End Property
@@ -122,10 +122,10 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property Scanner1Cut() As Boolean
         Get
-            Return IIf(kfr.ReadString("바코드스캐너", "확인문자제거").Trim.ToUpper = "설정", True, False)
+            Return IIf(mSetIni.ReadString("바코드스캐너", "확인문자제거").Trim.ToUpper = "설정", True, False)
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString("바코드스캐너", "확인문자제거", IIf(Value, "설정", "해제"))
+            mSetIni.WriteString("바코드스캐너", "확인문자제거", IIf(Value, "설정", "해제"))
         End Set
     End Property
 
@@ -136,10 +136,10 @@ Partial Public Class clsSetInfo
     Public Property Scanner2Cut() As Boolean
         Get
 
-            Return IIf(kfr.ReadString("바코드스캐너", "스캐너2확인문자제거").Trim.ToUpper = "설정", True, False)
+            Return IIf(mSetIni.ReadString("바코드스캐너", "스캐너2확인문자제거").Trim.ToUpper = "설정", True, False)
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString("바코드스캐너", "스캐너2확인문자제거", IIf(Value, "설정", "해제"))
+            mSetIni.WriteString("바코드스캐너", "스캐너2확인문자제거", IIf(Value, "설정", "해제"))
         End Set
     End Property
 
@@ -148,41 +148,41 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property ToCompanyD() As String
         Get
-            Dim tmp As String = kfr.ReadString("출력정보", "업체명")
+            Dim tmp As String = mSetIni.ReadString("출력정보", "업체명")
             Return tmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("출력정보", "업체명", Value)
+            mSetIni.WriteString("출력정보", "업체명", Value)
         End Set
     End Property
 
     Public Property ToJusoD() As String
         Get
-            Dim tmp As String = kfr.ReadString("출력정보", "주소")
+            Dim tmp As String = mSetIni.ReadString("출력정보", "주소")
             Return tmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("출력정보", "주소", Value)
+            mSetIni.WriteString("출력정보", "주소", Value)
         End Set
     End Property
 
     Public Property ToJuso2D() As String
         Get
-            Dim tmp As String = kfr.ReadString("출력정보", "주소2")
+            Dim tmp As String = mSetIni.ReadString("출력정보", "주소2")
             Return tmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("출력정보", "주소2", Value)
+            mSetIni.WriteString("출력정보", "주소2", Value)
         End Set
     End Property
 
     Public Property ToTelD() As String
         Get
-            Dim tmp As String = kfr.ReadString("출력정보", "전화번호")
+            Dim tmp As String = mSetIni.ReadString("출력정보", "전화번호")
             Return tmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("출력정보", "전화번호", Value)
+            mSetIni.WriteString("출력정보", "전화번호", Value)
         End Set
     End Property
 
@@ -194,15 +194,15 @@ Partial Public Class clsSetInfo
         Get
             ' The test is on length only, so a value of just spaces counts as set and is returned
             ' as is.
-            If kfr.ReadString("전표인쇄", "업체명").Length > 0 Then
-                Return kfr.ReadString("전표인쇄", "업체명")
+            If mSetIni.ReadString("전표인쇄", "업체명").Length > 0 Then
+                Return mSetIni.ReadString("전표인쇄", "업체명")
             Else
-                kfr.WriteString("전표인쇄", "업체명", Company)
+                mSetIni.WriteString("전표인쇄", "업체명", Company)
                 Return Company
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "업체명", Value)
+            mSetIni.WriteString("전표인쇄", "업체명", Value)
         End Set
     End Property
 
@@ -211,15 +211,15 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property JusoD() As String
         Get
-            If Not kfr.ReadString("전표인쇄", "주소").ToString.Length > 0 Then
-                kfr.WriteString("전표인쇄", "주소", CompJuso)
+            If Not mSetIni.ReadString("전표인쇄", "주소").ToString.Length > 0 Then
+                mSetIni.WriteString("전표인쇄", "주소", CompJuso)
                 Return CompJuso
             Else
-                Return kfr.ReadString("전표인쇄", "주소")
+                Return mSetIni.ReadString("전표인쇄", "주소")
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "주소", Value)
+            mSetIni.WriteString("전표인쇄", "주소", Value)
         End Set
     End Property
 
@@ -228,15 +228,15 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property telD() As String
         Get
-            If Not kfr.ReadString("전표인쇄", "전화번호").ToString.Length > 0 Then
-                kfr.WriteString("전표인쇄", "전화번호", CompTel)
+            If Not mSetIni.ReadString("전표인쇄", "전화번호").ToString.Length > 0 Then
+                mSetIni.WriteString("전표인쇄", "전화번호", CompTel)
                 Return CompTel
             Else
-                Return kfr.ReadString("전표인쇄", "전화번호")
+                Return mSetIni.ReadString("전표인쇄", "전화번호")
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "전화번호", Value)
+            mSetIni.WriteString("전표인쇄", "전화번호", Value)
         End Set
     End Property
 
@@ -246,29 +246,29 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property DVCompany() As String
         Get
-            If Not kfr.ReadString("전표인쇄", "대표업체명").ToString.Length > 0 Then
-                kfr.WriteString("전표인쇄", "대표업체명", "")
+            If Not mSetIni.ReadString("전표인쇄", "대표업체명").ToString.Length > 0 Then
+                mSetIni.WriteString("전표인쇄", "대표업체명", "")
                 Return ""
             Else
-                Return kfr.ReadString("전표인쇄", "대표업체명")
+                Return mSetIni.ReadString("전표인쇄", "대표업체명")
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "대표업체명", Value)
+            mSetIni.WriteString("전표인쇄", "대표업체명", Value)
         End Set
     End Property
 
     Public Property DVTel() As String
         Get
-            If Not kfr.ReadString("전표인쇄", "대표전화번호").ToString.Length > 0 Then
-                kfr.WriteString("전표인쇄", "대표전화번호", "")
+            If Not mSetIni.ReadString("전표인쇄", "대표전화번호").ToString.Length > 0 Then
+                mSetIni.WriteString("전표인쇄", "대표전화번호", "")
                 Return ""
             Else
-                Return kfr.ReadString("전표인쇄", "대표전화번호")
+                Return mSetIni.ReadString("전표인쇄", "대표전화번호")
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "대표전화번호", Value)
+            mSetIni.WriteString("전표인쇄", "대표전화번호", Value)
         End Set
     End Property
     ''' <summary>
@@ -276,15 +276,15 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property DVCost() As String
         Get
-            If Not kfr.ReadString("전표인쇄", "원가").ToString.Length > 0 Then
-                kfr.WriteString("전표인쇄", "원가", "")
+            If Not mSetIni.ReadString("전표인쇄", "원가").ToString.Length > 0 Then
+                mSetIni.WriteString("전표인쇄", "원가", "")
                 Return ""
             Else
-                Return kfr.ReadString("전표인쇄", "원가")
+                Return mSetIni.ReadString("전표인쇄", "원가")
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "원가", Value)
+            mSetIni.WriteString("전표인쇄", "원가", Value)
         End Set
     End Property
 
@@ -294,15 +294,15 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property DVMemo() As String
         Get
-            If Not kfr.ReadString("전표인쇄", "전화번호2").ToString.Length > 0 Then
-                kfr.WriteString("전표인쇄", "전화번호2", "")
+            If Not mSetIni.ReadString("전표인쇄", "전화번호2").ToString.Length > 0 Then
+                mSetIni.WriteString("전표인쇄", "전화번호2", "")
                 Return ""
             Else
-                Return kfr.ReadString("전표인쇄", "전화번호2")
+                Return mSetIni.ReadString("전표인쇄", "전화번호2")
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "전화번호2", Value)
+            mSetIni.WriteString("전표인쇄", "전화번호2", Value)
         End Set
     End Property
 
@@ -312,15 +312,15 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property DVKind() As String
         Get
-            If Not kfr.ReadString("전표인쇄", "응대문구").ToString.Length > 0 Then
-                kfr.WriteString("전표인쇄", "응대문구", "")
+            If Not mSetIni.ReadString("전표인쇄", "응대문구").ToString.Length > 0 Then
+                mSetIni.WriteString("전표인쇄", "응대문구", "")
                 Return ""
             Else
-                Return kfr.ReadString("전표인쇄", "응대문구")
+                Return mSetIni.ReadString("전표인쇄", "응대문구")
             End If
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString("전표인쇄", "응대문구", Value)
+            mSetIni.WriteString("전표인쇄", "응대문구", Value)
         End Set
     End Property
 
@@ -329,14 +329,14 @@ Partial Public Class clsSetInfo
     ''' </summary>
     Public Property DVPrintList() As Boolean
         Get
-            If kfr.ReadString("전표인쇄", "지역별도매인쇄") = "설정" Then
+            If mSetIni.ReadString("전표인쇄", "지역별도매인쇄") = "설정" Then
                 Return True
             Else
                 Return False
             End If
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString("전표인쇄", "지역별도매인쇄", IIf(Value, "설정", "해제"))
+            mSetIni.WriteString("전표인쇄", "지역별도매인쇄", IIf(Value, "설정", "해제"))
         End Set
     End Property
 End Class

@@ -9,7 +9,7 @@ Partial Public Class clsSetInfo
     Public Property ItemNameVat() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "기본품목Vat")
+            asTmp = mSetIni.ReadString(PuKbn00, "기본품목Vat")
 
             If asTmp = "" Then
                 ItemNameVat = "(메인)염색"
@@ -19,7 +19,7 @@ Partial Public Class clsSetInfo
             ItemNameVat = asTmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString(PuKbn00, "기본품목Vat", Value)
+            mSetIni.WriteString(PuKbn00, "기본품목Vat", Value)
         End Set
     End Property
 
@@ -30,19 +30,19 @@ Partial Public Class clsSetInfo
     Public Property EmailPrint() As Boolean
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00_J, "자동메일")
+            asTmp = mSetIni.ReadString(PuKbn00_J, "자동메일")
 
             EmailPrint = IIf(asTmp = "True", True, False)
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString(PuKbn00_J, "자동메일", IIf(Value, "True", "False"))
+            mSetIni.WriteString(PuKbn00_J, "자동메일", IIf(Value, "True", "False"))
         End Set
     End Property
 
     Public Property ItemNameNoVat() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "기본품목NoVat")
+            asTmp = mSetIni.ReadString(PuKbn00, "기본품목NoVat")
 
             If asTmp = "" Then
                 ItemNameNoVat = "(메인)세탁"
@@ -52,7 +52,7 @@ Partial Public Class clsSetInfo
             ItemNameNoVat = asTmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString(PuKbn00, "기본품목NoVat", Value)
+            mSetIni.WriteString(PuKbn00, "기본품목NoVat", Value)
         End Set
     End Property
 
@@ -64,7 +64,7 @@ Partial Public Class clsSetInfo
         Get
             Dim asTmp As String
 
-                asTmp = kfr.ReadString(PuKbn00, "Vat용수")
+                asTmp = mSetIni.ReadString(PuKbn00, "Vat용수")
                 ' The blank default is applied before the numeric test, so an empty key reaches
                 ' the range check as 0.5 and is returned.
                 If asTmp.Trim.Length = 0 Then asTmp = "0.5"
@@ -88,21 +88,21 @@ Partial Public Class clsSetInfo
                 Else
                     Value = 2
                 End If
-                kfr.WriteString(PuKbn00, "Vat용수", Value)
+                mSetIni.WriteString(PuKbn00, "Vat용수", Value)
         End Set
     End Property
 
     Public Property VatBigo() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "Vat비고")
+            asTmp = mSetIni.ReadString(PuKbn00, "Vat비고")
 
             VatBigo = asTmp
         End Get
         Set(ByVal Value As String)
             ' Blank or whitespace-only values are never written, so the note already stored stays
             ' in place. This setter cannot clear it.
-            If Not Value.Trim.Length = 0 Then kfr.WriteString(PuKbn00, "Vat비고", Value)
+            If Not Value.Trim.Length = 0 Then mSetIni.WriteString(PuKbn00, "Vat비고", Value)
         End Set
     End Property
 
@@ -112,12 +112,12 @@ Partial Public Class clsSetInfo
     Public Property CallVatItemNameForm() As Boolean
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "VAT접수창여부")
+            asTmp = mSetIni.ReadString(PuKbn00, "VAT접수창여부")
 
             CallVatItemNameForm = IIf(asTmp = "True", True, False)
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString(PuKbn00, "VAT접수창여부", IIf(Value, "True", "False"))
+            mSetIni.WriteString(PuKbn00, "VAT접수창여부", IIf(Value, "True", "False"))
         End Set
     End Property
 
@@ -128,22 +128,22 @@ Partial Public Class clsSetInfo
     Public Property 포인트_카드() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "포인트_카드")
+            asTmp = mSetIni.ReadString(PuKbn00, "포인트_카드")
             포인트_카드 = asTmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString(PuKbn00, "포인트_카드", Value)
+            mSetIni.WriteString(PuKbn00, "포인트_카드", Value)
         End Set
     End Property
 
     Public Property 포인트_현금비카드() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "포인트_현금비카드")
+            asTmp = mSetIni.ReadString(PuKbn00, "포인트_현금비카드")
             포인트_현금비카드 = asTmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString(PuKbn00, "포인트_현금비카드", Value)
+            mSetIni.WriteString(PuKbn00, "포인트_현금비카드", Value)
         End Set
     End Property
 
@@ -155,7 +155,7 @@ Partial Public Class clsSetInfo
     Public Property CardPayType() As eCardPayType
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "CardPayType")
+            asTmp = mSetIni.ReadString(PuKbn00, "CardPayType")
             If asTmp = "" Then
                 CardPayType = eCardPayType.수기입력형
             Else
@@ -164,7 +164,7 @@ Partial Public Class clsSetInfo
         End Get
         Set(ByVal Value As eCardPayType)
             ' Writes the numeric form, so the getter's CByte can read it back.
-            kfr.WriteString(PuKbn00, "CardPayType", CByte(Value).ToString)
+            mSetIni.WriteString(PuKbn00, "CardPayType", CByte(Value).ToString)
         End Set
     End Property
 
@@ -175,7 +175,7 @@ Partial Public Class clsSetInfo
     Public Property ScrResolution() As eScrResolution
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "ScrResolution")
+            asTmp = mSetIni.ReadString(PuKbn00, "ScrResolution")
             If asTmp = "" Then
                 ScrResolution = eScrResolution.scr1024x768
             Else
@@ -183,7 +183,7 @@ Partial Public Class clsSetInfo
             End If
         End Get
         Set(ByVal Value As eScrResolution)
-            kfr.WriteString(PuKbn00, "ScrResolution", CByte(Value).ToString)
+            mSetIni.WriteString(PuKbn00, "ScrResolution", CByte(Value).ToString)
         End Set
     End Property
 
@@ -194,7 +194,7 @@ Partial Public Class clsSetInfo
     Public Property ScrResolution고객() As eScrResolution
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "ScrResolution고객")
+            asTmp = mSetIni.ReadString(PuKbn00, "ScrResolution고객")
             If asTmp = "" Then
                 ScrResolution고객 = eScrResolution.scr1024x768
             Else
@@ -202,7 +202,7 @@ Partial Public Class clsSetInfo
             End If
         End Get
         Set(ByVal Value As eScrResolution)
-            kfr.WriteString(PuKbn00, "ScrResolution고객", CByte(Value).ToString)
+            mSetIni.WriteString(PuKbn00, "ScrResolution고객", CByte(Value).ToString)
         End Set
     End Property
 
@@ -214,7 +214,7 @@ Partial Public Class clsSetInfo
     Public Property AllowIpgum() As Boolean
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00, "입금허용")
+            asTmp = mSetIni.ReadString(PuKbn00, "입금허용")
             If asTmp = "" Then
                 AllowIpgum = False
             Else
@@ -222,7 +222,7 @@ Partial Public Class clsSetInfo
             End If
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString(PuKbn00, "입금허용", IIf(Value, "True", "False"))
+            mSetIni.WriteString(PuKbn00, "입금허용", IIf(Value, "True", "False"))
         End Set
     End Property
 
@@ -243,13 +243,13 @@ Partial Public Class clsSetInfo
             If modCommon.SetInfo.ck전표저장실시간체크 Then
                 Today = Now()
             Else
-                Today = kfs ' 전표저장실시간체크항목 false이면 설정된 날자를 가져온다.
+                Today = mToday ' 전표저장실시간체크항목 false이면 설정된 날자를 가져온다.
             End If
         End Get
         Set(ByVal Value As Date)
             ' The setter stores the value no matter how the flag is set, so it takes effect as
             ' soon as the flag is turned off.
-            kfs = Value
+            mToday = Value
         End Set
     End Property
 
@@ -257,20 +257,20 @@ Partial Public Class clsSetInfo
         Get
             ' Reads the stored field directly and ignores the real-time flag. If Today was never
             ' assigned, this is the year of the default Date value.
-            ThisYear = kfs.Year.ToString
+            ThisYear = mToday.Year.ToString
         End Get
     End Property
 
     Public Property SujuName() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00_J, "Suju")
+            asTmp = mSetIni.ReadString(PuKbn00_J, "Suju")
 
             ' A blank key falls back to the label "접수". Any stored text is returned as it is.
             SujuName = IIf(asTmp = "", "접수", asTmp)
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString(PuKbn00_J, "Suju", Value)
+            mSetIni.WriteString(PuKbn00_J, "Suju", Value)
         End Set
     End Property
 
@@ -280,7 +280,7 @@ Partial Public Class clsSetInfo
     Public Property SujuPrint() As Boolean
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00_J, "SujuPrint")
+            asTmp = mSetIni.ReadString(PuKbn00_J, "SujuPrint")
 
             If asTmp = "" Then
                 SujuPrint = False
@@ -289,7 +289,7 @@ Partial Public Class clsSetInfo
             End If
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString(PuKbn00_J, "SujuPrint", IIf(Value, "True", "False"))
+            mSetIni.WriteString(PuKbn00_J, "SujuPrint", IIf(Value, "True", "False"))
         End Set
     End Property
 
@@ -299,7 +299,7 @@ Partial Public Class clsSetInfo
     Public Property SujuPrintKeep() As Boolean
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00_J, "SujuPrintKeep")
+            asTmp = mSetIni.ReadString(PuKbn00_J, "SujuPrintKeep")
 
             If asTmp = "" Then
                 SujuPrintKeep = False
@@ -308,7 +308,7 @@ Partial Public Class clsSetInfo
             End If
         End Get
         Set(ByVal Value As Boolean)
-            kfr.WriteString(PuKbn00_J, "SujuPrintKeep", IIf(Value, "True", "False"))
+            mSetIni.WriteString(PuKbn00_J, "SujuPrintKeep", IIf(Value, "True", "False"))
         End Set
     End Property
 
@@ -319,11 +319,11 @@ Partial Public Class clsSetInfo
     Public Property PrtNameGurae() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00_J, "PrtNameGurae")
+            asTmp = mSetIni.ReadString(PuKbn00_J, "PrtNameGurae")
             PrtNameGurae = asTmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString(PuKbn00_J, "PrtNameGurae", Value)
+            mSetIni.WriteString(PuKbn00_J, "PrtNameGurae", Value)
         End Set
     End Property
 
@@ -331,34 +331,34 @@ Partial Public Class clsSetInfo
         Get
             ' IIf evaluates both branches, so the key is read twice. A blank value is replaced by
             ' 0, which becomes "0" when assigned to the String.
-            Dim asTmp As String = IIf(kfr.ReadString(PuKbn00_J, "TopMarginGurae") = "", 0, kfr.ReadString(PuKbn00_J, "TopMarginGurae"))
+            Dim asTmp As String = IIf(mSetIni.ReadString(PuKbn00_J, "TopMarginGurae") = "", 0, mSetIni.ReadString(PuKbn00_J, "TopMarginGurae"))
             ' A stored "2.5" gives 2.5, and a blank key gives 0 through the step above.
             TopMarginGurae = IIf(IsNumeric(asTmp), CSng(asTmp), 0)
         End Get
         Set(ByVal Value As Single)
-            kfr.WriteString(PuKbn00_J, "TopMarginGurae", Value.ToString)
+            mSetIni.WriteString(PuKbn00_J, "TopMarginGurae", Value.ToString)
         End Set
     End Property
 
     Public Property LeftMarginGurae() As Single
         Get
             ' Same read pattern as TopMarginGurae: a blank key gives 0.
-            Dim asTmp As String = IIf(kfr.ReadString(PuKbn00_J, "LeftMarginGurae") = "", 0, kfr.ReadString(PuKbn00_J, "LeftMarginGurae"))
+            Dim asTmp As String = IIf(mSetIni.ReadString(PuKbn00_J, "LeftMarginGurae") = "", 0, mSetIni.ReadString(PuKbn00_J, "LeftMarginGurae"))
             LeftMarginGurae = IIf(IsNumeric(asTmp), CSng(asTmp), 0)
         End Get
         Set(ByVal Value As Single)
-            kfr.WriteString(PuKbn00_J, "LeftMarginGurae", Value.ToString)
+            mSetIni.WriteString(PuKbn00_J, "LeftMarginGurae", Value.ToString)
         End Set
     End Property
 
     Public Property CenterMarginGurae() As Single
         Get
             ' Same read pattern again: a blank key gives 0, and the setter writes Value.ToString.
-            Dim asTmp As String = IIf(kfr.ReadString(PuKbn00_J, "CenterMarginGurae") = "", 0, kfr.ReadString(PuKbn00_J, "CenterMarginGurae"))
+            Dim asTmp As String = IIf(mSetIni.ReadString(PuKbn00_J, "CenterMarginGurae") = "", 0, mSetIni.ReadString(PuKbn00_J, "CenterMarginGurae"))
             CenterMarginGurae = IIf(IsNumeric(asTmp), CSng(asTmp), 0)
         End Get
         Set(ByVal Value As Single)
-            kfr.WriteString(PuKbn00_J, "CenterMarginGurae", Value.ToString)
+            mSetIni.WriteString(PuKbn00_J, "CenterMarginGurae", Value.ToString)
         End Set
     End Property
 
@@ -366,11 +366,11 @@ Partial Public Class clsSetInfo
     Public Property PrtNameVAT() As String
         Get
             Dim asTmp As String
-            asTmp = kfr.ReadString(PuKbn00_J, "PrtNameVat")
+            asTmp = mSetIni.ReadString(PuKbn00_J, "PrtNameVat")
             PrtNameVAT = asTmp
         End Get
         Set(ByVal Value As String)
-            kfr.WriteString(PuKbn00_J, "PrtNameVat", Value)
+            mSetIni.WriteString(PuKbn00_J, "PrtNameVat", Value)
         End Set
     End Property
 
@@ -378,11 +378,11 @@ Partial Public Class clsSetInfo
         Get
             ' Unlike the Gurae margins, a blank key here defaults to "22", so an unset VAT top
             ' margin reads as 22 rather than 0.
-            Dim asTmp As String = IIf(kfr.ReadString(PuKbn00_J, "TopMarginVAT") = "", "22", kfr.ReadString(PuKbn00_J, "TopMarginVAT"))
+            Dim asTmp As String = IIf(mSetIni.ReadString(PuKbn00_J, "TopMarginVAT") = "", "22", mSetIni.ReadString(PuKbn00_J, "TopMarginVAT"))
             TopMarginVAT = IIf(IsNumeric(asTmp), CSng(asTmp), 22)
         End Get
         Set(ByVal Value As Single)
-            kfr.WriteString(PuKbn00_J, "TopMarginVAT", Value.ToString)
+            mSetIni.WriteString(PuKbn00_J, "TopMarginVAT", Value.ToString)
         End Set
     End Property
 
