@@ -3,57 +3,57 @@ Public Class clsSetInfoDrPrt
     ''' INI accessor behind every persisted property. ReadString and WriteString always take the
     ''' section first and the key second. Flags are stored as "++" for true and "--" for false.
     ''' </summary>
-    Private mza As clsModIni
+    Private mIni As clsModIni
     ''' <summary>
     ''' Cipher object used only by encode and DecodeStr, for the database values kept in the Xdb
     ''' section.
     ''' </summary>
-    Private mzb As ClsCrypto
+    Private mCrypt As ClsCrypto
     '-----------------------------------------------------
-    Private mzc As String   'XDB 종류
-    Private mzd As String   'DB가 있는 디렉토리
-    Private mze As String   'DB Srouce
-    Private mzf As String   'DB ID
-    Private mzg As String   'DB PASSWORD
-    Private mzh As String   'DB 이름
+    Private mXdb As String   'XDB 종류
+    Private mXdbDir As String   'DB가 있는 디렉토리
+    Private mXdbSource As String   'DB Srouce
+    Private mXdbId As String   'DB ID
+    Private mXdbPass As String   'DB PASSWORD
+    Private mXdbDataBas As String   'DB 이름
     Private mzi As String   'PCS_ID
     Private mzj As String   'PCS_KEY
     ''' <summary>
     ''' Exposed read-only through FirstRun.
     ''' </summary>
-    Private mzk As Boolean  '첫번째 시작인가?
+    Private mFirstRun As Boolean  '첫번째 시작인가?
 #Region "변수"
     Dim mzl As Single   '여백
     Dim mzm As Single   '용지시작위치
     Dim mzn As Single   '여백
-    Dim mzo As Boolean  '목록에서 인쇄
-    Dim mzp As Boolean  '수정에서 인쇄
+    Dim mPrtToPrint As Boolean  '목록에서 인쇄
+    Dim mPrtFromPrint As Boolean  '수정에서 인쇄
     ''' <summary>
     ''' Backing value for PrtVat. The getter returns this field and does not re-read the INI.
     ''' </summary>
-    Dim mzq As Boolean
+    Dim mPrtVat As Boolean
     Dim mzr As Decimal  'vat율_수정화면 최초시
     ''' <summary>
     ''' Backing value for PrtPort. It keeps the caller's casing, while the INI copy is lowercased.
     ''' </summary>
-    Dim mzs As String   '사용중인포트
-    Dim mzt As Boolean
+    Dim mPrtPort As String   '사용중인포트
+    Dim mUseDrawer As Boolean
     ''' <summary>
     ''' Backing value for DoVat. As with PrtVat, the getter returns this field and the setter
     ''' updates both the field and the INI.
     ''' </summary>
-    Dim mzu As Boolean  '부가세 계산
+    Dim mDoVat As Boolean  '부가세 계산
     '----------------------
-    Dim mzv As String   '상호
-    Dim mzw As String   '대표전화
-    Dim mzx As String   'FAX
-    Dim mzy As String   '업태
-    Dim mzz As String   '종목 
-    Dim naa As String   '주소
-    Dim nab As String   '담당자
-    Dim nac As String   '사업자번호
-    Dim nad As String   '은행계좌
-    Dim nae As String   '공지사항
+    Dim mCompName As String   '상호
+    Dim mCompTel As String   '대표전화
+    Dim mCompFax As String   'FAX
+    Dim mCompUp As String   '업태
+    Dim mCompJong As String   '종목 
+    Dim mCompJuso As String   '주소
+    Dim mCompMan As String   '담당자
+    Dim mCompNo As String   '사업자번호
+    Dim mCompBankNo As String   '은행계좌
+    Dim mCompNotice As String   '공지사항
 #End Region
 #Region "영수증프린타"
     ''' <summary>
@@ -62,12 +62,12 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property ShortCutKey() As String
         Get
-            Dim temp As String = mza.ReadString("PRTVIEWCapture", "ShortCutKey")
+            Dim temp As String = mIni.ReadString("PRTVIEWCapture", "ShortCutKey")
             If temp = "" Then Return "ALT_P"
             Return temp
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("PRTVIEWCapture", "ShortCutKey", Value.ToUpper)
+            mIni.WriteString("PRTVIEWCapture", "ShortCutKey", Value.ToUpper)
         End Set
     End Property
     ''' <summary>
@@ -76,38 +76,38 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property IsSelectedMiniPrt() As Boolean
         Get
-            If mza.ReadString("PRTEx", "MiniPrt") = "--" Then Return False
+            If mIni.ReadString("PRTEx", "MiniPrt") = "--" Then Return False
             Return True
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PRTEx", "MiniPrt", IIf(Value, "++", "--"))
+            mIni.WriteString("PRTEx", "MiniPrt", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
     ''' Reads True only when the stored value is exactly "++"; a missing key or "--" reads as False.
-    ''' The setter also caches the value in mzt.
+    ''' The setter also caches the value in mUseDrawer.
     ''' </summary>
     Public Property UseDrawer() As Boolean
         Get
-            If mza.ReadString("PRTEx", "Change") = "++" Then Return True
+            If mIni.ReadString("PRTEx", "Change") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mzt = Value
-            mza.WriteString("PRTEx", "Change", IIf(Value, "++", "--"))
+            mUseDrawer = Value
+            mIni.WriteString("PRTEx", "Change", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
-    ''' The getter returns the cached mzs rather than the INI entry. Setting "COM1" caches "COM1"
+    ''' The getter returns the cached mPrtPort rather than the INI entry. Setting "COM1" caches "COM1"
     ''' but stores "com1".
     ''' </summary>
     Public Property PrtPort() As String
         Get
-            Return mzs
+            Return mPrtPort
         End Get
         Set(ByVal Value As String)
-            mzs = Value
-            mza.WriteString("PRTEx", "PrintPort", Value.ToLower)
+            mPrtPort = Value
+            mIni.WriteString("PRTEx", "PrintPort", Value.ToLower)
         End Set
     End Property
     ''' <summary>
@@ -115,14 +115,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property PrtKeep() As Boolean
         Get
-            If mza.ReadString("PRTEx", "Keep") = "++" Then Return True
+            If mIni.ReadString("PRTEx", "Keep") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
             If Value Then
-                mza.WriteString("PRTEx", "Keep", "++")
+                mIni.WriteString("PRTEx", "Keep", "++")
             Else
-                mza.WriteString("PRTEx", "Keep", "--")
+                mIni.WriteString("PRTEx", "Keep", "--")
             End If
         End Set
     End Property
@@ -132,29 +132,29 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property ShowKj() As Boolean
         Get
-            Dim ikj As String = mza.ReadString("PRTEx", "ShowKj")
+            Dim ikj As String = mIni.ReadString("PRTEx", "ShowKj")
             If ikj.Trim = "++" Then Return True Else Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PRTEx", "ShowKj", IIf(Value, "++", "--"))
+            mIni.WriteString("PRTEx", "ShowKj", IIf(Value, "++", "--"))
         End Set
     End Property
     Public Property PrtGuraeTo() As Boolean
         Get
-            Dim ikj As String = mza.ReadString("PRTEx", "PrtGuraeTo")
+            Dim ikj As String = mIni.ReadString("PRTEx", "PrtGuraeTo")
             If ikj.Trim = "++" Then Return True Else Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PRTEx", "PrtGuraeTo", IIf(Value, "++", "--"))
+            mIni.WriteString("PRTEx", "PrtGuraeTo", IIf(Value, "++", "--"))
         End Set
     End Property
     Public Property PrtGuraeFrom() As Boolean
         Get
-            Dim ikj As String = mza.ReadString("PRTEx", "PrtGuraeFrom")
+            Dim ikj As String = mIni.ReadString("PRTEx", "PrtGuraeFrom")
             If ikj.Trim = "++" Then Return True Else Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PRTEx", "PrtGuraeFrom", IIf(Value, "++", "--"))
+            mIni.WriteString("PRTEx", "PrtGuraeFrom", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
@@ -164,39 +164,39 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property Round() As Boolean
         Get
-            If mza.ReadString("PRTEx", "Round") <> "--" Then
-                mza.WriteString("PRTEx", "Round", "--")
+            If mIni.ReadString("PRTEx", "Round") <> "--" Then
+                mIni.WriteString("PRTEx", "Round", "--")
                 Return True
             End If
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PRTEx", "Round", IIf(Value, "++", "--"))
+            mIni.WriteString("PRTEx", "Round", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
-    ''' The getter returns the cached mzq, not the INI entry. The setter updates both.
+    ''' The getter returns the cached mPrtVat, not the INI entry. The setter updates both.
     ''' </summary>
     Public Property PrtVat() As Boolean
         Get
-            Return mzq
+            Return mPrtVat
         End Get
         Set(ByVal Value As Boolean)
-            mzq = Value
-            mza.WriteString("PRTEx", "PrtVat", IIf(Value, "++", "--"))
+            mPrtVat = Value
+            mIni.WriteString("PRTEx", "PrtVat", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
-    ''' The getter returns the cached mzu. The setter writes the flag from the field it has just
+    ''' The getter returns the cached mDoVat. The setter writes the flag from the field it has just
     ''' assigned.
     ''' </summary>
     Public Property DoVat() As Boolean
         Get
-            Return mzu
+            Return mDoVat
         End Get
         Set(ByVal Value As Boolean)
-            mzu = Value
-            mza.WriteString("PRTEx", "DoVat", IIf(mzu, "++", "--"))
+            mDoVat = Value
+            mIni.WriteString("PRTEx", "DoVat", IIf(mDoVat, "++", "--"))
         End Set
     End Property
     ''' <summary>
@@ -205,11 +205,11 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property VatRatio() As Decimal
         Get
-            Dim tmp As String = mza.ReadString("PRTEx", "VatRatio")
+            Dim tmp As String = mIni.ReadString("PRTEx", "VatRatio")
             If IsNumeric(tmp) Then Return CDec(tmp) Else Return 0
         End Get
         Set(ByVal Value As Decimal)
-            mza.WriteString("PRTEx", "VatRatio", CStr(Value))
+            mIni.WriteString("PRTEx", "VatRatio", CStr(Value))
         End Set
     End Property
     ''' <summary>
@@ -217,14 +217,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property RunDrNet() As Boolean
         Get
-            If mza.ReadString("VelnoLia", "RunDrNet") = "++" Then Return True
+            If mIni.ReadString("VelnoLia", "RunDrNet") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
             If Value Then
-                mza.WriteString("VelnoLia", "RunDrNet", "++")
+                mIni.WriteString("VelnoLia", "RunDrNet", "++")
             Else
-                mza.WriteString("VelnoLia", "RunDrNet", "--")
+                mIni.WriteString("VelnoLia", "RunDrNet", "--")
             End If
         End Set
     End Property
@@ -234,18 +234,18 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property DrNetPath() As String
         Get
-            Return mza.ReadString("VelnoLia", "Path").ToString.ToUpper
+            Return mIni.ReadString("VelnoLia", "Path").ToString.ToUpper
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("VelnoLia", "Path", Value.ToUpper)
+            mIni.WriteString("VelnoLia", "Path", Value.ToUpper)
         End Set
     End Property
     Public Property DrNetParam() As String
         Get
-            Return mza.ReadString("VelnoLia", "Param")
+            Return mIni.ReadString("VelnoLia", "Param")
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("VelnoLia", "Param", Value)
+            mIni.WriteString("VelnoLia", "Param", Value)
         End Set
     End Property
     ''' <summary>
@@ -269,31 +269,31 @@ Public Class clsSetInfoDrPrt
     End Function
     Public ReadOnly Property FirstRun() As Boolean
         Get
-            Return mzk
+            Return mFirstRun
         End Get
     End Property
     ''' <summary>
-    ''' Backed by mzp and stored under key "PrtqMain". The getter returns the cached field.
+    ''' Backed by mPrtFromPrint and stored under key "PrtqMain". The getter returns the cached field.
     ''' </summary>
     Public Property PrtFromPrint() As Boolean
         Get
-            Return mzp
+            Return mPrtFromPrint
         End Get
         Set(ByVal Value As Boolean)
-            mzp = Value
-            mza.WriteString("PRTEx", "PrtqMain", IIf(Value, "++", "--"))
+            mPrtFromPrint = Value
+            mIni.WriteString("PRTEx", "PrtqMain", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
-    ''' Backed by mzo and stored under key "PrtList". The getter returns the cached field.
+    ''' Backed by mPrtToPrint and stored under key "PrtList". The getter returns the cached field.
     ''' </summary>
     Public Property PrtToPrint() As Boolean
         Get
-            Return mzo
+            Return mPrtToPrint
         End Get
         Set(ByVal Value As Boolean)
-            mzo = Value
-            mza.WriteString("PRTEx", "PrtList", IIf(Value, "++", "--"))
+            mPrtToPrint = Value
+            mIni.WriteString("PRTEx", "PrtList", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
@@ -302,14 +302,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property PrtIpgumList() As Boolean
         Get
-            If mza.ReadString("PRTEx", "IPGUMLIST") <> "--" Then
-                mza.WriteString("PRTEx", "IPGUMLIST", "--")
+            If mIni.ReadString("PRTEx", "IPGUMLIST") <> "--" Then
+                mIni.WriteString("PRTEx", "IPGUMLIST", "--")
                 Return True
             End If
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PRTEx", "IPGUMLIST", IIf(Value, "++", "--"))
+            mIni.WriteString("PRTEx", "IPGUMLIST", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
@@ -317,14 +317,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property PrtJan() As Boolean
         Get
-            If mza.ReadString("PRTEx", "Jan") <> "--" Then
-                mza.WriteString("PRTEx", "Jan", "--")
+            If mIni.ReadString("PRTEx", "Jan") <> "--" Then
+                mIni.WriteString("PRTEx", "Jan", "--")
                 Return True
             End If
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PRTEx", "Jan", IIf(Value, "++", "--"))
+            mIni.WriteString("PRTEx", "Jan", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
@@ -333,12 +333,12 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property RecieptTitle() As String
         Get
-            Dim temp As String = mza.ReadString("PRTEx", "REciepTitle")
+            Dim temp As String = mIni.ReadString("PRTEx", "REciepTitle")
             If temp = "" Then Return "영 수 증"
             Return temp
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("PRTEx", "REciepTitle", Value)
+            mIni.WriteString("PRTEx", "REciepTitle", Value)
         End Set
     End Property
     ''' <summary>
@@ -347,22 +347,22 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property FreeCode() As Integer  '일반코드
         Get
-            Dim Str As String = mza.ReadString("Code", "FreeCode")
+            Dim Str As String = mIni.ReadString("Code", "FreeCode")
             If IsNumeric(Str) Then Return CInt(Str)
             Return 0
         End Get
         Set(ByVal Value As Integer)
-            mza.WriteString("Code", "FreeCode", CStr(Value))
+            mIni.WriteString("Code", "FreeCode", CStr(Value))
         End Set
     End Property
     Public Property SomaeCode() As Integer  '소매코드
         Get
-            Dim Str As String = mza.ReadString("Code", "SomaeCode")
+            Dim Str As String = mIni.ReadString("Code", "SomaeCode")
             If IsNumeric(Str) Then Return CInt(Str)
             Return 0
         End Get
         Set(ByVal Value As Integer)
-            mza.WriteString("Code", "SomaeCode", CStr(Value))
+            mIni.WriteString("Code", "SomaeCode", CStr(Value))
         End Set
     End Property
     ''' <summary>
@@ -371,11 +371,11 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property PrtName() As String
         Get
-            Dim Str As String = mza.ReadString("PrtName", "PrtPort").ToString
+            Dim Str As String = mIni.ReadString("PrtName", "PrtPort").ToString
             Return Str
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("PrtName", "PrtPort", Value)
+            mIni.WriteString("PrtName", "PrtPort", Value)
         End Set
     End Property
     ''' <summary>
@@ -384,22 +384,22 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property PrtTopMargin() As Integer
         Get
-            Dim str As String = mza.ReadString("PrtMargin", "top")
+            Dim str As String = mIni.ReadString("PrtMargin", "top")
             If IsNumeric(str) Then Return CInt(str)
             Return 0
         End Get
         Set(ByVal Value As Integer)
-            mza.WriteString("PrtMargin", "top", CStr(Value))
+            mIni.WriteString("PrtMargin", "top", CStr(Value))
         End Set
     End Property
     Public Property PrtLeftMargin() As Integer
         Get
-            Dim str As String = mza.ReadString("PrtMargin", "left")
+            Dim str As String = mIni.ReadString("PrtMargin", "left")
             If IsNumeric(str) Then Return CInt(str)
             Return 0
         End Get
         Set(ByVal Value As Integer)
-            mza.WriteString("PrtMargin", "left", CStr(Value))
+            mIni.WriteString("PrtMargin", "left", CStr(Value))
         End Set
     End Property
     ''' <summary>
@@ -407,14 +407,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property PrtDirect() As Boolean
         Get
-            If mza.ReadString("PrtDirect", "NoTempFile") = "--" Then Return False
+            If mIni.ReadString("PrtDirect", "NoTempFile") = "--" Then Return False
             Return True
         End Get
         Set(ByVal Value As Boolean)
             If Value Then
-                mza.WriteString("PrtDirect", "NoTempFile", "++")
+                mIni.WriteString("PrtDirect", "NoTempFile", "++")
             Else
-                mza.WriteString("PrtDirect", "NoTempFile", "--")
+                mIni.WriteString("PrtDirect", "NoTempFile", "--")
             End If
         End Set
     End Property
@@ -423,29 +423,29 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property PrtMemo() As Boolean
         Get
-            If mza.ReadString("PrtMemo", "Memo") = "--" Then Return False
+            If mIni.ReadString("PrtMemo", "Memo") = "--" Then Return False
             Return True
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PrtMemo", "Memo", IIf(Value, "++", "--"))
+            mIni.WriteString("PrtMemo", "Memo", IIf(Value, "++", "--"))
         End Set
     End Property
     Public Property PrtMemo2() As Boolean
         Get
-            If mza.ReadString("PrtMemo", "Memo2") = "--" Then Return False
+            If mIni.ReadString("PrtMemo", "Memo2") = "--" Then Return False
             Return True
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PrtMemo", "Memo2", IIf(Value, "++", "--"))
+            mIni.WriteString("PrtMemo", "Memo2", IIf(Value, "++", "--"))
         End Set
     End Property
     Public Property PrtKjMemo() As Boolean
         Get
-            If mza.ReadString("PrtMemo", "KjMemo") = "--" Then Return False
+            If mIni.ReadString("PrtMemo", "KjMemo") = "--" Then Return False
             Return True
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("PrtMemo", "KjMemo", IIf(Value, "++", "--"))
+            mIni.WriteString("PrtMemo", "KjMemo", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
@@ -538,14 +538,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property SaveId() As Boolean
         Get
-            If mza.ReadString("SaveId", "Save") = "++" Then Return True
+            If mIni.ReadString("SaveId", "Save") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
             If Value Then
-                mza.WriteString("SaveId", "Save", "++")
+                mIni.WriteString("SaveId", "Save", "++")
             Else
-                mza.WriteString("SaveId", "Save", "--")
+                mIni.WriteString("SaveId", "Save", "--")
             End If
         End Set
     End Property
@@ -554,47 +554,47 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property ID() As String
         Get
-            Dim str As String = CStr(mza.ReadString("SaveId", "Id"))
+            Dim str As String = CStr(mIni.ReadString("SaveId", "Id"))
             Return str
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "Id", Value)
+            mIni.WriteString("SaveId", "Id", Value)
         End Set
     End Property
     Public Property ToCompanyD() As String
         Get
-            Dim str As String = CStr(mza.ReadString("SaveId", "ToCompanyD"))
+            Dim str As String = CStr(mIni.ReadString("SaveId", "ToCompanyD"))
             Return str
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "ToCompanyD", Value)
+            mIni.WriteString("SaveId", "ToCompanyD", Value)
         End Set
     End Property
     Public Property ToJusoD() As String
         Get
-            Dim str As String = CStr(mza.ReadString("SaveId", "ToJusoD"))
+            Dim str As String = CStr(mIni.ReadString("SaveId", "ToJusoD"))
             Return str
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "ToJusoD", Value)
+            mIni.WriteString("SaveId", "ToJusoD", Value)
         End Set
     End Property
     Public Property ToJuso2D() As String
         Get
-            Dim str As String = CStr(mza.ReadString("SaveId", "ToJuso2D"))
+            Dim str As String = CStr(mIni.ReadString("SaveId", "ToJuso2D"))
             Return str
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "ToJuso2D", Value)
+            mIni.WriteString("SaveId", "ToJuso2D", Value)
         End Set
     End Property
     Public Property ToTelD() As String
         Get
-            Dim str As String = CStr(mza.ReadString("SaveId", "ToTelD"))
+            Dim str As String = CStr(mIni.ReadString("SaveId", "ToTelD"))
             Return str
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "ToTelD", Value)
+            mIni.WriteString("SaveId", "ToTelD", Value)
         End Set
     End Property
     ''' <summary>
@@ -605,14 +605,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property companyD() As String
         Get
-            If mza.ReadString("SaveId", "CompanyD").Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "CompanyD"))
+            If mIni.ReadString("SaveId", "CompanyD").Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "CompanyD"))
             End If
-            mza.WriteString("SaveId", "CompanyD", Company)
+            mIni.WriteString("SaveId", "CompanyD", Company)
             Return Company
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "CompanyD", Value)
+            mIni.WriteString("SaveId", "CompanyD", Value)
         End Set
     End Property
     ''' <summary>
@@ -620,14 +620,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property JusoD() As String
         Get
-            If mza.ReadString("SaveId", "JusoD").ToString.Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "JusoD"))
+            If mIni.ReadString("SaveId", "JusoD").ToString.Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "JusoD"))
             End If
-            mza.WriteString("SaveId", "JusoD", CompJuso)
+            mIni.WriteString("SaveId", "JusoD", CompJuso)
             Return CompJuso
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "JusoD", Value)
+            mIni.WriteString("SaveId", "JusoD", Value)
         End Set
     End Property
     ''' <summary>
@@ -636,14 +636,14 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property telD() As String
         Get
-            If mza.ReadString("SaveId", "telD").ToString.Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "TelD"))
+            If mIni.ReadString("SaveId", "telD").ToString.Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "TelD"))
             End If
-            mza.WriteString("SaveId", "TelD", CompTel)
+            mIni.WriteString("SaveId", "TelD", CompTel)
             Return CompTel
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "TelD", Value)
+            mIni.WriteString("SaveId", "TelD", Value)
         End Set
     End Property
     ''' <summary>
@@ -652,62 +652,62 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property DVCompany() As String
         Get
-            If mza.ReadString("SaveId", "DVCompany").ToString.Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "DVCompany"))
+            If mIni.ReadString("SaveId", "DVCompany").ToString.Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "DVCompany"))
             End If
-            mza.WriteString("SaveId", "DVCompany", "")
+            mIni.WriteString("SaveId", "DVCompany", "")
             Return ""
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "DVCompany", Value)
+            mIni.WriteString("SaveId", "DVCompany", Value)
         End Set
     End Property
     Public Property DVTel() As String
         Get
-            If mza.ReadString("SaveId", "DVTel").ToString.Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "DVTel"))
+            If mIni.ReadString("SaveId", "DVTel").ToString.Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "DVTel"))
             End If
-            mza.WriteString("SaveId", "DVTel", "")
+            mIni.WriteString("SaveId", "DVTel", "")
             Return ""
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "DVTel", Value)
+            mIni.WriteString("SaveId", "DVTel", Value)
         End Set
     End Property
     Public Property DVCost() As String
         Get
-            If mza.ReadString("SaveId", "DVCost").ToString.Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "DVCost"))
+            If mIni.ReadString("SaveId", "DVCost").ToString.Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "DVCost"))
             End If
-            mza.WriteString("SaveId", "DVCost", "")
+            mIni.WriteString("SaveId", "DVCost", "")
             Return ""
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "DVCost", Value)
+            mIni.WriteString("SaveId", "DVCost", Value)
         End Set
     End Property
     Public Property DVMemo() As String
         Get
-            If mza.ReadString("SaveId", "DVMemo").ToString.Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "DVMemo"))
+            If mIni.ReadString("SaveId", "DVMemo").ToString.Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "DVMemo"))
             End If
-            mza.WriteString("SaveId", "DVMemo", "")
+            mIni.WriteString("SaveId", "DVMemo", "")
             Return ""
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "DVMemo", Value)
+            mIni.WriteString("SaveId", "DVMemo", Value)
         End Set
     End Property
     Public Property DVKind() As String
         Get
-            If mza.ReadString("SaveId", "DVKind").ToString.Length > 0 Then
-                Return CStr(mza.ReadString("SaveId", "DVKind"))
+            If mIni.ReadString("SaveId", "DVKind").ToString.Length > 0 Then
+                Return CStr(mIni.ReadString("SaveId", "DVKind"))
             End If
-            mza.WriteString("SaveId", "DVKind", "")
+            mIni.WriteString("SaveId", "DVKind", "")
             Return ""
         End Get
         Set(ByVal Value As String)
-            mza.WriteString("SaveId", "DVKind", Value)
+            mIni.WriteString("SaveId", "DVKind", Value)
         End Set
     End Property
 #Region "운송장 인쇄설정"
@@ -717,11 +717,11 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property DVPrintList() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrtList") = "++" Then Return True
+            If mIni.ReadString("SaveId", "DVPrtList") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("SaveId", "DVPrtList", IIf(Value, "++", "--"))
+            mIni.WriteString("SaveId", "DVPrtList", IIf(Value, "++", "--"))
         End Set
     End Property
     ''' <summary>
@@ -729,29 +729,29 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property DVPrintKEEP() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrinKeep") = "++" Then Return True
+            If mIni.ReadString("SaveId", "DVPrinKeep") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("SaveId", "DVPrinKeep", IIf(Value, "++", "--"))
+            mIni.WriteString("SaveId", "DVPrinKeep", IIf(Value, "++", "--"))
         End Set
     End Property
     Public Property DVPrintGUM() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrintGUM") = "++" Then Return True
+            If mIni.ReadString("SaveId", "DVPrintGUM") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("SaveId", "DVPrintGUM", IIf(Value, "++", "--"))
+            mIni.WriteString("SaveId", "DVPrintGUM", IIf(Value, "++", "--"))
         End Set
     End Property
     Public Property DVPrintDetail() As Boolean
         Get
-            If mza.ReadString("SaveId", "DVPrintDetail") = "++" Then Return True
+            If mIni.ReadString("SaveId", "DVPrintDetail") = "++" Then Return True
             Return False
         End Get
         Set(ByVal Value As Boolean)
-            mza.WriteString("SaveId", "DVPrintDetail", IIf(Value, "++", "--"))
+            mIni.WriteString("SaveId", "DVPrintDetail", IIf(Value, "++", "--"))
         End Set
     End Property
 #End Region
@@ -762,52 +762,52 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public ReadOnly Property Company() As String
         Get
-            Return mzv
+            Return mCompName
         End Get
     End Property
     Public ReadOnly Property CompTel() As String
         Get
-            Return mzw
+            Return mCompTel
         End Get
     End Property
     Public ReadOnly Property CompFax() As String
         Get
-            Return mzx
+            Return mCompFax
         End Get
     End Property
     Public ReadOnly Property CompUp() As String
         Get
-            Return mzy
+            Return mCompUp
         End Get
     End Property
     Public ReadOnly Property CompJong() As String
         Get
-            Return mzz
+            Return mCompJong
         End Get
     End Property
     Public ReadOnly Property CompJuso() As String
         Get
-            Return naa
+            Return mCompJuso
         End Get
     End Property
     Public ReadOnly Property CompMan() As String
         Get
-            Return nab
+            Return mCompMan
         End Get
     End Property
     Public ReadOnly Property CompNo() As String
         Get
-            Return nac
+            Return mCompNo
         End Get
     End Property
     Public ReadOnly Property CompBankNo() As String
         Get
-            Return nad
+            Return mCompBankNo
         End Get
     End Property
     Public ReadOnly Property CompNotice() As String
         Get
-            Return nae
+            Return mCompNotice
         End Get
     End Property
     ''' <summary>
@@ -830,25 +830,25 @@ Public Class clsSetInfoDrPrt
         ' DataTable.Select filters the table already in memory. Each repeat applies the same
         ' filter and yields the same row.
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Company") Is System.DBNull.Value Then mzv = "" Else mzv = DR("Company")
+        If DR("Company") Is System.DBNull.Value Then mCompName = "" Else mCompName = DR("Company")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Tel") Is System.DBNull.Value Then mzw = "" Else mzw = DR("Tel")
+        If DR("Tel") Is System.DBNull.Value Then mCompTel = "" Else mCompTel = DR("Tel")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Fax") Is System.DBNull.Value Then mzx = "" Else mzx = DR("Fax")
+        If DR("Fax") Is System.DBNull.Value Then mCompFax = "" Else mCompFax = DR("Fax")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("JongMok") Is System.DBNull.Value Then mzz = "" Else mzz = DR("JongMok")
+        If DR("JongMok") Is System.DBNull.Value Then mCompJong = "" Else mCompJong = DR("JongMok")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("UpTae") Is System.DBNull.Value Then mzy = "" Else mzy = DR("UpTae")
+        If DR("UpTae") Is System.DBNull.Value Then mCompUp = "" Else mCompUp = DR("UpTae")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Juso") Is System.DBNull.Value Then naa = "" Else naa = DR("Juso")
+        If DR("Juso") Is System.DBNull.Value Then mCompJuso = "" Else mCompJuso = DR("Juso")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Man") Is System.DBNull.Value Then nab = "" Else nab = DR("Man")
+        If DR("Man") Is System.DBNull.Value Then mCompMan = "" Else mCompMan = DR("Man")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Saupja_no") Is System.DBNull.Value Then nac = "" Else nac = DR("Saupja_no")
+        If DR("Saupja_no") Is System.DBNull.Value Then mCompNo = "" Else mCompNo = DR("Saupja_no")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Bankname") Is System.DBNull.Value Then nad = "" Else nad = DR("Bankname")
+        If DR("Bankname") Is System.DBNull.Value Then mCompBankNo = "" Else mCompBankNo = DR("Bankname")
         DR = DT.Select("GUBUN='000001'")(0)
-        If DR("Bankno") Is System.DBNull.Value Then nae = "" Else nae = DR("Bankno")
+        If DR("Bankno") Is System.DBNull.Value Then mCompNotice = "" Else mCompNotice = DR("Bankno")
         Return True
     End Function
 #End Region
@@ -887,38 +887,38 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property XdbDataBas() As String
         Get
-            Return mzh
+            Return mXdbDataBas
         End Get
         Set(ByVal Value As String)
-            mzh = Value
-            mza.WriteString("Xdb", "DarBas", encode(Value))
+            mXdbDataBas = Value
+            mIni.WriteString("Xdb", "DarBas", encode(Value))
         End Set
     End Property
     Public Property Xdbpass() As String
         Get
-            Return mzg
+            Return mXdbPass
         End Get
         Set(ByVal Value As String)
-            mzg = Value
-            mza.WriteString("Xdb", "Xdbpass", encode(Value))
+            mXdbPass = Value
+            mIni.WriteString("Xdb", "Xdbpass", encode(Value))
         End Set
     End Property
     Public Property XdbId() As String
         Get
-            Return mzf
+            Return mXdbId
         End Get
         Set(ByVal Value As String)
-            mzf = Value
-            mza.WriteString("Xdb", "XdbId", encode(Value))
+            mXdbId = Value
+            mIni.WriteString("Xdb", "XdbId", encode(Value))
         End Set
     End Property
     Public Property XdbSource() As String
         Get
-            Return mze
+            Return mXdbSource
         End Get
         Set(ByVal Value As String)
-            mze = Value
-            mza.WriteString("Xdb", "XdbSource", encode(Value))
+            mXdbSource = Value
+            mIni.WriteString("Xdb", "XdbSource", encode(Value))
         End Set
     End Property
     ''' <summary>
@@ -926,11 +926,11 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property XdbDir() As String
         Get
-            Return mzd
+            Return mXdbDir
         End Get
         Set(ByVal Value As String)
-            mzd = Value
-            mza.WriteString("Xdb", "XdbDir", Value)
+            mXdbDir = Value
+            mIni.WriteString("Xdb", "XdbDir", Value)
         End Set
     End Property
     ''' <summary>
@@ -939,12 +939,12 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Property Xdb() As String
         Get
-            Return mzc
+            Return mXdb
         End Get
         Set(ByVal Value As String)
             If Value = "SQL" Or Value = "ORACLE" Then
-                mzc = Value
-                mza.WriteString("Xdb", "Xdb", Value)
+                mXdb = Value
+                mIni.WriteString("Xdb", "Xdb", Value)
             End If
         End Set
     End Property
@@ -954,7 +954,7 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Private Function encode(ByVal str As String) As String
         If str <> "" Then
-            Dim temp As String = Me.mzb.Encrypt(str.Trim)
+            Dim temp As String = Me.mCrypt.Encrypt(str.Trim)
             Return temp.Replace(Chr(219), CStr(Asc(CStr(0))))
         Else
             Return ""
@@ -966,7 +966,7 @@ Public Class clsSetInfoDrPrt
     ''' </summary>
     Public Function DecodeStr(ByVal Str As String) As String
         If Str <> "" Then
-            Return Me.mzb.Decrypt(Str.Replace(CStr(Asc(CStr(0))), Chr(219)))
+            Return Me.mCrypt.Decrypt(Str.Replace(CStr(Asc(CStr(0))), Chr(219)))
         Else
             Return ""
         End If
