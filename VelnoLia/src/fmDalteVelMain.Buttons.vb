@@ -3,29 +3,29 @@ Imports VelnoLia.Util
 Partial Public Class fmDalteVelMain
     Inherits ucMain
 
-    Private lhm As clsPanme  '판매, 신규판매, 복합판매에 공통사용. 거래처+품목 한행으로 view기능
+    Private CurrentPanme As clsPanme  '판매, 신규판매, 복합판매에 공통사용. 거래처+품목 한행으로 view기능
     ''' <summary>
-    ''' Scroll offset for btItem_MouseDown. When the selected row is more than lhq rows below the
-    ''' first visible row, the grid scrolls so the row sits exactly lhq rows down.
+    ''' Scroll offset for btItem_MouseDown. When the selected row is more than ScrollRowOffset rows below the
+    ''' first visible row, the grid scrolls so the row sits exactly ScrollRowOffset rows down.
     ''' </summary>
-    Private lhq As Int32
+    Private ScrollRowOffset As Int32
 #Region "품목 대분류"
-    Private lht, lhu As DataTable   '대분류 테이블, 품목 테이블
+    Private PartTable, ItemTable As DataTable   '대분류 테이블, 품목 테이블
     ''' <summary>
-    ''' lhx and lhy are the current 1-based category and item pages, and lhz and lia are the slots
+    ''' PartPage and ItemPage are the current 1-based category and item pages, and ItemsPerPage and PartsPerPage are the slots
     ''' per page. lib and lic are the row counts that cap the last page.
     ''' </summary>
-    Private lhx, lhy, lhz, lia, [lib], lic As Int32
+    Private PartPage, ItemPage, ItemsPerPage, PartsPerPage, [lib], lic As Int32
     ''' <summary>
-    ''' 0-based row index into lht; ShowPartPage writes that row's NAME to lblPart.
+    ''' 0-based row index into PartTable; ShowPartPage writes that row's NAME to lblPart.
     ''' </summary>
-    Private lie As Int32
+    Private PartNameRow As Int32
 #End Region
 
 #Region "품목 subs"
     ''' <summary>
-    ''' Fills the item buttons from the sorted item view. The page runs from 1-based row lkk() to
-    ''' lkk()+lhz-1, or to lib if that is smaller. Slots past the last item stay Nothing, so their
+    ''' Fills the item buttons from the sorted item view. The page runs from 1-based row ItemStartRow() to
+    ''' ItemStartRow()+ItemsPerPage-1, or to lib if that is smaller. Slots past the last item stay Nothing, so their
     ''' captions, prices and Values come out blank.
     ''' </summary>
     Private Sub ShowItemPage()
@@ -33,36 +33,36 @@ Partial Public Class fmDalteVelMain
         Dim i As Int32
         Dim maxRow = 0
 
-        ' Example: lkk()=16, lhz=15, lib=20 gives 30 > 20, so maxRow=20 and only slots 0 to 4 are
+        ' Example: ItemStartRow()=16, ItemsPerPage=15, lib=20 gives 30 > 20, so maxRow=20 and only slots 0 to 4 are
         ' filled.
-        If (lkk() + lhz - 1 > [lib]) Then
+        If (ItemStartRow() + ItemsPerPage - 1 > [lib]) Then
             maxRow = [lib]
         Else
-            maxRow = lkk() + lhz - 1
+            maxRow = ItemStartRow() + ItemsPerPage - 1
         End If
 
-        ' The loop writes index i-lkk(), which stays below lhz. The buttons read only entries 0 to
+        ' The loop writes index i-ItemStartRow(), which stays below ItemsPerPage. The buttons read only entries 0 to
         ' 14.
         ReDim captions(20)
         ReDim prices(20)
         Dim values(20) As String
         ' The sort must be set before the loop, because .Item(i - 1) reads rows in DefaultView
         ' order, not table order.
-        lhu.DefaultView.Sort = DBN.Col.i값
-        For i = lkk() To maxRow
+        ItemTable.DefaultView.Sort = DBN.Col.i값
+        For i = ItemStartRow() To maxRow
 
-            With lhu.DefaultView
+            With ItemTable.DefaultView
                 ' A non-blank i값 turns the caption into the name plus "[" plus that value;
                 ' otherwise the caption is just the name.
                 If .Item(i - 1).Item(DBN.Col.i값).ToString.TrimEnd.Length > 0 Then
-                    captions(i - lkk()) = .Item(i - 1).Item(DBN.Col.c명) & "[" & .Item(i - 1).Item(DBN.Col.i값)
+                    captions(i - ItemStartRow()) = .Item(i - 1).Item(DBN.Col.c명) & "[" & .Item(i - 1).Item(DBN.Col.i값)
                 Else
-                    captions(i - lkk()) = .Item(i - 1).Item(DBN.Col.c명)
+                    captions(i - ItemStartRow()) = .Item(i - 1).Item(DBN.Col.c명)
                 End If
-                prices(i - lkk()) = NumStr(CDec(.Item(i - 1).Item(DBN.Col.d가)))
+                prices(i - ItemStartRow()) = NumStr(CDec(.Item(i - 1).Item(DBN.Col.d가)))
                 ' The BANPUM column becomes the button Value, which is later checked as numeric
                 ' and added as the item code.
-                values(i - lkk()) = .Item(i - 1).Item("BANPUM")
+                values(i - ItemStartRow()) = .Item(i - 1).Item("BANPUM")
             End With
 
         Next i
@@ -117,26 +117,26 @@ Partial Public Class fmDalteVelMain
 
         ' Shows the current page over the total, for example 2/2 for the second page of 20 items
         ' at 15 per page.
-        lblItemPage.Text = lhy.ToString & "/" & ItemPageCount().ToString
+        lblItemPage.Text = ItemPage.ToString & "/" & ItemPageCount().ToString
 
 
     End Sub
 
     ''' <summary>
-    ''' lhy is kept at 1 or above. The page is redrawn and InfoMessage cleared even when the page
+    ''' ItemPage is kept at 1 or above. The page is redrawn and InfoMessage cleared even when the page
     ''' number did not change.
     ''' </summary>
     Private Sub btItemPrev_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btItemPrev품목이전.MouseDown
-        If lhy > 1 Then lhy -= 1
+        If ItemPage > 1 Then ItemPage -= 1
         ShowItemPage()
         InfoMessage = eMsg.공백
     End Sub
 
     ''' <summary>
-    ''' lhy stops at ItemPageCount(); it redraws on every press, like the previous-page handler.
+    ''' ItemPage stops at ItemPageCount(); it redraws on every press, like the previous-page handler.
     ''' </summary>
     Private Sub btItemNext_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btItemNext품목다음.MouseDown
-        If lhy < ItemPageCount() Then lhy += 1
+        If ItemPage < ItemPageCount() Then ItemPage += 1
         ShowItemPage()
         InfoMessage = eMsg.공백
     End Sub
@@ -147,7 +147,7 @@ Partial Public Class fmDalteVelMain
 
     ''' <summary>
     ''' Same paging scheme as ShowItemPage, but the start row comes from PartStartRow(). It reads
-    ''' lht.Rows in table order with no sort, and fills only the first six of the nine name slots.
+    ''' PartTable.Rows in table order with no sort, and fills only the first six of the nine name slots.
     ''' </summary>
     Private Sub ShowPartPage()
         Dim partNames() As String
@@ -155,21 +155,21 @@ Partial Public Class fmDalteVelMain
         Dim maxRow = 0
 
 
-        ' Example: lhx=2, lia=6, lic=10 gives a start row of 7. Since 7+6-1=12 > 10, maxRow=10 and
+        ' Example: PartPage=2, PartsPerPage=6, lic=10 gives a start row of 7. Since 7+6-1=12 > 10, maxRow=10 and
         ' slots 0 to 3 are filled.
-        If (PartStartRow() + lia - 1 > lic) Then
+        If (PartStartRow() + PartsPerPage - 1 > lic) Then
             maxRow = lic
         Else
-            maxRow = PartStartRow() + lia - 1
+            maxRow = PartStartRow() + PartsPerPage - 1
         End If
 
         ReDim partNames(8)
         ' Colours start as empty strings. An unfilled slot therefore gets Value "", and
-        ' btPart_MouseDown skips lkj for it.
+        ' btPart_MouseDown skips ShowPartItems for it.
         Dim partColors() As String = {"", "", "", "", "", "", "", ""}
         For i = PartStartRow() To maxRow
-            partNames(i - PartStartRow()) = CStr(lht.Rows(i - 1).Item("NAME"))
-            partColors(i - PartStartRow()) = CStr(lht.Rows(i - 1).Item("COLOR"))
+            partNames(i - PartStartRow()) = CStr(PartTable.Rows(i - 1).Item("NAME"))
+            partColors(i - PartStartRow()) = CStr(PartTable.Rows(i - 1).Item("COLOR"))
         Next i
         btPart01.CaptionText = partNames(0) : btPart02.CaptionText = partNames(1) : btpart03.CaptionText = partNames(2) : btpart04.CaptionText = partNames(3)
         btPart05.CaptionText = partNames(4) : btPart06.CaptionText = partNames(5)
@@ -177,10 +177,10 @@ Partial Public Class fmDalteVelMain
         btPart01.Value = partColors(0) : btPart02.Value = partColors(1) : btpart03.Value = partColors(2) : btpart04.Value = partColors(3)
         btPart05.Value = partColors(4) : btPart06.Value = partColors(5)
 
-        lblPartPage.Text = lhx & "/" & PartPageCount()
+        lblPartPage.Text = PartPage & "/" & PartPageCount()
 
-        ' Independent of the page shown; it always names row lie of lht.
-        lblPart.Text = CStr(lht.Rows(lie).Item("NAME"))
+        ' Independent of the page shown; it always names row PartNameRow of PartTable.
+        lblPart.Text = CStr(PartTable.Rows(PartNameRow).Item("NAME"))
 
     End Sub
 
@@ -193,11 +193,11 @@ Partial Public Class fmDalteVelMain
     End Function
 
     Private Function ItemPageCount() As Int32
-        ItemPageCount = GetPageCount(lhz, [lib])
+        ItemPageCount = GetPageCount(ItemsPerPage, [lib])
     End Function
 
     Private Function PartPageCount() As Int32
-        PartPageCount = GetPageCount(lia, lic)
+        PartPageCount = GetPageCount(PartsPerPage, lic)
     End Function
 
     ''' <summary>
@@ -205,7 +205,7 @@ Partial Public Class fmDalteVelMain
     ''' which the callers read as Rows(6).
     ''' </summary>
     Private Function PartStartRow() As Int32
-        PartStartRow = lhx * lia - (lia - 1)
+        PartStartRow = PartPage * PartsPerPage - (PartsPerPage - 1)
     End Function
 #End Region
 
@@ -259,17 +259,17 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Category paging mirrors item paging: lhx is kept between 1 and PartPageCount(), and the page
+    ''' Category paging mirrors item paging: PartPage is kept between 1 and PartPageCount(), and the page
     ''' is redrawn each time.
     ''' </summary>
     Private Sub btPartPrev_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btPartPrev대분류이전.MouseDown
-        If lhx > 1 Then lhx -= 1
+        If PartPage > 1 Then PartPage -= 1
         ShowPartPage()
         InfoMessage = eMsg.공백
     End Sub
 
     Private Sub btPartNext_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btPartNext대분류다음.MouseDown
-        If lhx < PartPageCount() Then lhx += 1
+        If PartPage < PartPageCount() Then PartPage += 1
         ShowPartPage()
         InfoMessage = eMsg.공백
     End Sub
@@ -277,14 +277,14 @@ Partial Public Class fmDalteVelMain
 
 #Region "대분류 click"
     ''' <summary>
-    ''' Shows the tapped category's caption at once. lkj is called only for a button whose Value is
+    ''' Shows the tapped category's caption at once. ShowPartItems is called only for a button whose Value is
     ''' non-empty, which excludes blank slots on the last page.
     ''' </summary>
     Private Sub btPart_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btPart06.MouseDown, btPart05.MouseDown, _
     btpart04.MouseDown, btpart03.MouseDown, btPart02.MouseDown, btPart01.MouseDown
         lblPart.Text = CType(sender, crystalButton).CaptionText
         If CType(sender, crystalButton).Value <> "" Then
-            lkj(CType(sender, crystalButton).Value)
+            ShowPartItems(CType(sender, crystalButton).Value)
         End If
         InfoMessage = eMsg.공백
     End Sub
@@ -292,8 +292,8 @@ Partial Public Class fmDalteVelMain
 
 #Region "품목 click"
     ''' <summary>
-    ''' Only a non-empty numeric Value is added to lhm, so blank item slots reach just the ljn call
-    ''' and the message reset. After adding, the modified row's 구분 cell is selected before lly runs.
+    ''' Only a non-empty numeric Value is added to CurrentPanme, so blank item slots reach just the RefreshPanme call
+    ''' and the message reset. After adding, the modified row's 구분 cell is selected before SelectRow runs.
     ''' </summary>
     Private Sub btItem_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btItem15.MouseDown, btItem12.MouseDown, _
         btItem09.MouseDown, btItem14.MouseDown, btItem11.MouseDown, btItem08.MouseDown, _
@@ -303,20 +303,20 @@ Partial Public Class fmDalteVelMain
 
         Dim code As Object = CType(sender, crystalButton).Value
         If code <> "" AndAlso IsNumeric(code) Then
-            lhm.AddItem(CStr(code), clsSetInfo.eHowSearchItem.FindCode, SetInfo.EaHap, True)
+            CurrentPanme.AddItem(CStr(code), clsSetInfo.eHowSearchItem.FindCode, SetInfo.EaHap, True)
             '행을 활성화 시킨다.
-            dgvJunpo.Rows(lhm.Modifiedrowkey).Cells("구분").Selected = True
+            dgvJunpo.Rows(CurrentPanme.Modifiedrowkey).Cells("구분").Selected = True
 
             '행표시 
-            lly(lhm.Modifiedrowkey, True)
+            SelectRow(CurrentPanme.Modifiedrowkey, True)
 
-            ' Example: selected row 25, first visible row 10, lhq=12. Since 15 > 12, the first
+            ' Example: selected row 25, first visible row 10, ScrollRowOffset=12. Since 15 > 12, the first
             ' visible row becomes 25-12 = 13.
-            If dgvJunpo.SelectedCells(0).RowIndex - dgvJunpo.FirstDisplayedScrollingRowIndex > lhq Then
-                dgvJunpo.FirstDisplayedScrollingRowIndex = dgvJunpo.SelectedCells(0).RowIndex - lhq
+            If dgvJunpo.SelectedCells(0).RowIndex - dgvJunpo.FirstDisplayedScrollingRowIndex > ScrollRowOffset Then
+                dgvJunpo.FirstDisplayedScrollingRowIndex = dgvJunpo.SelectedCells(0).RowIndex - ScrollRowOffset
             End If
         End If
-        ljn()
+        RefreshPanme()
         InfoMessage = eMsg.공백
     End Sub
 #End Region
@@ -363,10 +363,10 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Both clear buttons share the same ljv call.
+    ''' Both clear buttons share the same ClearEntryBox call.
     ''' </summary>
     Private Sub btCls_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btCls.MouseDown, btumCls.MouseDown
-        ljv()
+        ClearEntryBox()
     End Sub
 
     Private Sub btBanpum_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btBanpum.Click, btumBanPum.Click
@@ -375,7 +375,7 @@ Partial Public Class fmDalteVelMain
 
     ''' <summary>
     ''' With mode False, the caption of btumBanPum decides the direction: 판매모드변경 means sale mode, so
-    ''' the call switches to return mode, sets lhm.isBanPumMode and calls POSutil.POS모드변경(True); any
+    ''' the call switches to return mode, sets CurrentPanme.isBanPumMode and calls POSutil.POS모드변경(True); any
     ''' other caption switches back. The caption strings here therefore act as the mode flag.
     ''' </summary>
     Private Sub SetBanpumMode(Optional ByVal mode As Boolean = False)
@@ -384,7 +384,7 @@ Partial Public Class fmDalteVelMain
 
         If Not mode Then
             If btumBanPum.CaptionText = "판매모드변경" Then
-                lhm.isBanPumMode = True
+                CurrentPanme.isBanPumMode = True
                 InfoMessage("", True) = eMsg.판매모드_안내
                 btumBanPum.BottomGreadientColor = Color.Gold
                 btumBanPum.ForeColor = Color.Red
@@ -403,7 +403,7 @@ Partial Public Class fmDalteVelMain
                 POSutil.POS모드변경(True)
 
             Else
-                lhm.isBanPumMode = False
+                CurrentPanme.isBanPumMode = False
                 btumBanPum.BottomGreadientColor = Color.LightSlateGray
                 btumBanPum.ForeColor = Color.Black
                 btumBanPum.CaptionText = "판매모드변경"
@@ -455,11 +455,11 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Like the item and new-sale paths, ljn runs after lhm changes the sale.
+    ''' Like the item and new-sale paths, RefreshPanme runs after CurrentPanme changes the sale.
     ''' </summary>
     Private Sub ShowPanmeList()
-        lhm.PanmeList()
-        ljn()
+        CurrentPanme.PanmeList()
+        RefreshPanme()
     End Sub
 
     Private Sub btExit_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btExit.MouseDown
@@ -499,7 +499,7 @@ Partial Public Class fmDalteVelMain
     ''' Passes 0 as the row argument; the item variant below passes the selected row instead.
     ''' </summary>
     Private Sub ShowRecentGurae()
-        lhm.ListRecent(clsDbDrRecentList.eKindOfRecentList.거래처최근거래, 0)
+        CurrentPanme.ListRecent(clsDbDrRecentList.eKindOfRecentList.거래처최근거래, 0)
     End Sub
 
     Private Sub btRecentItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btumrecentItem.Click, btRecentItem.Click
@@ -507,12 +507,12 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Runs only when ljs() is true. It uses the index of the first selected row, so it depends on
+    ''' Runs only when HasSelectedRow() is true. It uses the index of the first selected row, so it depends on
     ''' at least one row being selected.
     ''' </summary>
     Private Sub ShowRecentItem()
-        If ljs() Then
-            lhm.ListRecent(clsDbDrRecentList.eKindOfRecentList.품목최근거래, dgvJunpo.SelectedRows(0).Index)
+        If HasSelectedRow() Then
+            CurrentPanme.ListRecent(clsDbDrRecentList.eKindOfRecentList.품목최근거래, dgvJunpo.SelectedRows(0).Index)
         End If
     End Sub
 
@@ -523,11 +523,11 @@ Partial Public Class fmDalteVelMain
 
     ''' <summary>
     ''' After the new sale, the mode display is reset to sale mode only when the grid has no rows;
-    ''' lhm.isBanPumMode itself is left as it was.
+    ''' CurrentPanme.isBanPumMode itself is left as it was.
     ''' </summary>
     Private Sub NewPanme()
-        lhm.NewPanme신규판매()
-        ljn()
+        CurrentPanme.NewPanme신규판매()
+        RefreshPanme()
         If dgvJunpo.RowCount = 0 Then
             SetBanpumMode(True)
         End If
@@ -551,10 +551,10 @@ Partial Public Class fmDalteVelMain
     End Sub
 
     ''' <summary>
-    ''' Unlike most buttons here, this one acts on MouseUp, passing False to llu.
+    ''' Unlike most buttons here, this one acts on MouseUp, passing False to RedrawMode.
     ''' </summary>
     Private Sub btMode_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles btMode.MouseUp
-        llu(False)
+        RedrawMode(False)
     End Sub
 
 End Class

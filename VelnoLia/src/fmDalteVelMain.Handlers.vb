@@ -138,7 +138,7 @@ Partial Public Class fmDalteVelMain
         Dim dlg As New InBuga
 
         dlg.InWorkKind = 3
-        With lhm.Total
+        With CurrentPanme.Total
             ' Passes the current FIELD_TotalJMAMT total as the dialog's base amount.
             dlg.RSUMEX = CDec(NumStr(CDec(.Item(clsPanme.FIELD_TotalJMAMT))))
         End With
@@ -148,7 +148,7 @@ Partial Public Class fmDalteVelMain
         If dlg.DialogResult = DialogResult.OK Then
 
             ' The typed text is parsed by util.drVAL, and fn기본세팅 then redraws the totals.
-            lhm.부가세수동입력(CDec(util.drVAL(dlg.tb부가세.Text, True)))
+            CurrentPanme.부가세수동입력(CDec(util.drVAL(dlg.tb부가세.Text, True)))
             fn기본세팅()
 
         End If

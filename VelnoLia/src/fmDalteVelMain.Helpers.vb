@@ -75,38 +75,38 @@ Partial Public Class fmDalteVelMain
 #End Region
 
 #Region "obfuscated .4 block"
-    ''' <summary>First 1-based row of item page lhy: page 2 with 15 per page gives 16.</summary>
-    Private Function lkk() As Int32
-        Return lhy * lhz - (lhz - 1)
+    ''' <summary>First 1-based row of item page ItemPage: page 2 with 15 per page gives 16.</summary>
+    Private Function ItemStartRow() As Int32
+        Return ItemPage * ItemsPerPage - (ItemsPerPage - 1)
     End Function
 
     ''' <summary>A part button: its items are loaded and shown from the first page.</summary>
-    Private Sub lkj(ByVal partValue As String)
+    Private Sub ShowPartItems(ByVal partValue As String)
         ItemButtonSetting(partValue)
     End Sub
 
-    ''' <summary>Refreshes the sale on screen after lhm changed it.</summary>
-    Private Sub ljn()
+    ''' <summary>Refreshes the sale on screen after CurrentPanme changed it.</summary>
+    Private Sub RefreshPanme()
         ShowPanme()
     End Sub
 
     ''' <summary>Recent items need a selected row to list against.</summary>
-    Private Function ljs() As Boolean
+    Private Function HasSelectedRow() As Boolean
         Return CheckCurrentPointCell()
     End Function
 
     ''' <summary>The clear key: the entry box is emptied.</summary>
-    Private Sub ljv()
+    Private Sub ClearEntryBox()
         ClearItemText()
     End Sub
 
     ''' <summary>Shows row iRow of the sale (same as ShowSelectedRow).</summary>
-    Private Sub lly(ByVal iRow As Integer, ByVal bScroll As Boolean)
+    Private Sub SelectRow(ByVal iRow As Integer, ByVal bScroll As Boolean)
         ShowSelectedRow(iRow, bScroll)
     End Sub
 
     ''' <summary>The mode button: the current mode is shown again.</summary>
-    Private Sub llu(ByVal b As Boolean)
+    Private Sub RedrawMode(ByVal b As Boolean)
         POS모드변경화면표시()
     End Sub
 #End Region

@@ -97,7 +97,7 @@ Partial Public Class fmDalteVelMain
             lb지점명.Text = ""
         End If
         xPanme = New clsPanme(lblMsg)
-        lhm = xPanme ' the same sale under the name the buttons of .4 use
+        CurrentPanme = xPanme ' the same sale under the name the buttons of .4 use
         ShowPanme()
         OpenScanner(xScan1Port, SetInfo.Scanner1Port, SetInfo.Scanner1Cut)
         OpenScanner(xScan2Port, SetInfo.Scanner2Port, SetInfo.Scanner2Cut)
