@@ -123,8 +123,8 @@ Partial Public Class frmPRINT
         Dim c비교용, c현재 As Object
         Dim n변환 As Integer
         Dim n건수 As Integer
-        Dim d1(qhd) As Decimal
-        Dim d2(qhd) As Decimal
+        Dim d1(n필드수) As Decimal
+        Dim d2(n필드수) As Decimal
         If fpS.RowCount = 0 Or fpS.ColumnCount <= n집계컬럼 Then Exit Sub
 
         Dim sInfo(0) As SortInfo
@@ -137,7 +137,7 @@ Partial Public Class frmPRINT
         c현재 = fpS.Cells(i, n집계컬럼).Text
         Do
             n건수 = n건수 + 1
-            For ii = 0 To qhd - 1
+            For ii = 0 To n필드수 - 1
                 If spFIELD(ii, 2) = "합계" Then
                     Dim m1 As Decimal
                     m1 = drVAL(fpS.Cells(i, ii).Text, True)
@@ -151,7 +151,7 @@ Partial Public Class frmPRINT
             If i + 1 > fpS.RowCount - 1 OrElse c비교용 <> c현재 Then
                 n변환 = n변환 + 1
                 '같은 정보가 지속되지 않으므로 값을 여기서 sp에 보여주어야 함
-                For ii = 0 To qhd - 1
+                For ii = 0 To n필드수 - 1
                     If spFIELD(ii, 2) = "합계" Then
                         fpS.Cells(n변환, ii).Text = TRA(d2(ii), spFIELD(ii, 1), "0", -1, -1)
                     Else
@@ -161,7 +161,7 @@ Partial Public Class frmPRINT
                 If n건수 > 1 Then
                     fpS.Cells(n변환, n삭제컬럼).Text = fpS.Cells(n변환, n삭제컬럼).Text & "/" & n건수 & "건"
                 End If
-                ReDim d2(qhd)           '합계치 초기화
+                ReDim d2(n필드수)           '합계치 초기화
                 c비교용 = c현재
                 n건수 = 0
             End If
@@ -177,10 +177,10 @@ Partial Public Class frmPRINT
 
         Dim i, ii As Integer, n건수 As Integer, n총건수 As Integer
         Dim c비교용, c현재 As Object
-		Dim d1(qhd) As Decimal      '합계
-		Dim d2(qhd) As Decimal      '소계
-        Dim d4(qhd) As Decimal      '평균건수
-        Dim d5(qhd) As Decimal      '소계 평균건수
+		Dim d1(n필드수) As Decimal      '합계
+		Dim d2(n필드수) As Decimal      '소계
+        Dim d4(n필드수) As Decimal      '평균건수
+        Dim d5(n필드수) As Decimal      '소계 평균건수
 		Dim stxt As String
 		is한건소계 = is한건소계 Or (cfg숫자("보고서환경", "한건소계시소계표시", "") = 1)
 		If fpS.RowCount = 0 Or fpS.RowCount <= nStartRow Then Exit Sub
@@ -191,7 +191,7 @@ Partial Public Class frmPRINT
         End If
 		Do
             n건수 = n건수 + 1 : n총건수 = n총건수 + 1
-            For ii = 0 To qhd - 1
+            For ii = 0 To n필드수 - 1
                 If spFIELD(ii, 2) = "합계" Then
                     Dim m1 As Decimal
                     m1 = drVAL(fpS.Cells(i, ii).Text, True)
@@ -227,7 +227,7 @@ Partial Public Class frmPRINT
                             fpS.Cells(i, 0, i, fpS.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 1, False, True, False, False)
                             fpS.Cells(i + 1, 0, i + 1, fpS.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 2, False, True, False, False)
                         End If
-                        For ii = 0 To qhd - 1
+                        For ii = 0 To n필드수 - 1
                             If spFIELD(ii, 2) = "합계" Or spFIELD(ii, 2) = "최대" Then
                                 If spFIELD(ii, 1) = xxPICGUM Then
                                     fpS.Cells(i, ii).Text = TRG(d2(ii), spFIELD(ii, 1), "")
@@ -245,7 +245,7 @@ Partial Public Class frmPRINT
                         i = i + 1
                         If is누계 Then
                             fpS.Rows.Add(i + 1, 1)
-                            For ii = 0 To qhd - 1
+                            For ii = 0 To n필드수 - 1
                                 If spFIELD(ii, 2) = "합계" Or spFIELD(ii, 2) = "최대" Then
                                     If spFIELD(ii, 1) = xxPICGUM Then
                                         fpS.Cells(i, ii).Text = TRG(d1(ii), spFIELD(ii, 1), "")
@@ -265,8 +265,8 @@ Partial Public Class frmPRINT
                         fpS.Cells(i, 0, i, fpS.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 1, False, False, False, True)
                     End If
 
-                    ReDim d2(qhd)
-                    ReDim d5(qhd)
+                    ReDim d2(n필드수)
+                    ReDim d5(n필드수)
 
                     c비교용 = c현재
                     n건수 = 0
@@ -277,7 +277,7 @@ Partial Public Class frmPRINT
 		fpS.RowCount = fpS.RowCount + 1
 		i = fpS.RowCount - 1
 		fpS.Cells(i, 0, i, fpS.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 2, False, True, False, False)
-        For ii = 0 To qhd - 1
+        For ii = 0 To n필드수 - 1
             If spFIELD(ii, 2) = "합계" Or spFIELD(ii, 2) = "최대" Then
                 If spFIELD(ii, 1) = xxPICGUM Then
                     fpS.Cells(i, ii).Text = TRG(d1(ii), spFIELD(ii, 1), "")
@@ -294,7 +294,7 @@ Partial Public Class frmPRINT
         stxt = "합  계 " & n총건수 & "건 "
         fpS.Cells(i, 0).Text = stxt
         If config.xTEST = False Then
-            fpS.ColumnCount = qhd
+            fpS.ColumnCount = n필드수
         End If
         If is소계만출력 Then
             i = fpS.RowCount - 1

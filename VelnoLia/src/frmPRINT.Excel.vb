@@ -8,7 +8,7 @@ Partial Public Class frmPRINT
     ''' </summary>
     Private qht As String
 
-    Private Function qjs() As Boolean
+    Private Function fpExcel표준포맷2() As Boolean
         ' Both early returns happen before the progress form exists, so nothing has to be closed
         ' on these paths.
         If C닷넷버전.닷넷46이상체크 = False Then Return False
@@ -178,8 +178,8 @@ Partial Public Class frmPRINT
     '-----------------------------------------------------------------------------
     'DATA용 EXCEL로 복사
     '
-    Private Function qjt() As Boolean
-        ' Same last-visible-column scan as in qjs; with no visible column the array still spans
+    Private Function fpExcel수치포맷() As Boolean
+        ' Same last-visible-column scan as in fpExcel표준포맷2; with no visible column the array still spans
         ' every column.
         Dim n마지막컬럼 As Integer = fpS.ColumnCount - 1
         Dim C As Integer
@@ -258,7 +258,7 @@ Partial Public Class frmPRINT
                     sheet = .Worksheets.Add()
                     sheet.Name = ProtectedText.Store.Decode(1338128)
                     Dim S타이틀() As String
-                    qjq(S타이틀)
+                    F엑셀타이틀(S타이틀)
                     For n = 0 To S타이틀.Length - 1
                         ' Chr(65 + n) gives A, B, C and so on, so this addressing covers only the
                         ' first 26 title parts.
@@ -400,7 +400,7 @@ Partial Public Class frmPRINT
                 .Cells(.RowCount - 1, 0).CellType = util_Farpoint.TxtCell
                 If fp.Sheets.Count > 1 Then
                     s타이틀 = qhc
-                    ' Unlike qjs, the parts are read by part index rather than by sheet, so every
+                    ' Unlike fpExcel표준포맷2, the parts are read by part index rather than by sheet, so every
                     ' sheet gets the same title.
                     For i As Integer = 0 To SubTitle.Length - 1
                         s타이틀 += ProtectedText.Store.Decode(1338482) + a복수쉬트Title.Item(i + 1)

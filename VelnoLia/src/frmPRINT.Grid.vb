@@ -191,9 +191,9 @@ Partial Public Class frmPRINT
             ix = .ActiveSheetIndex
 
             If e1.ColumnHeader = True Then
-                ' An empty qhz entry for this sheet means there is no stored totals row, so no
+                ' An empty al합계행 entry for this sheet means there is no stored totals row, so no
                 ' rows are removed.
-                If qhz(ix).Count = 0 Then Exit Sub
+                If al합계행(ix).Count = 0 Then Exit Sub
                 Dim s셀 As String
                 Dim s행 As String
                 With .Sheets(ix)
@@ -245,17 +245,17 @@ Partial Public Class frmPRINT
     ''' </summary>
     Private Sub ev정렬(ByVal s1 As System.Object, ByVal e1 As FarPoint.Win.Spread.AutoSortedColumnEventArgs) Handles fp.AutoSortedColumn
         Dim ix As Integer = fp.ActiveSheetIndex
-        If qhz(ix).Count = 0 Then Exit Sub
+        If al합계행(ix).Count = 0 Then Exit Sub
         With fp.Sheets(ix)
             .RowCount += 1
             Dim ii = .RowCount - 1
 
             ' Draws a top border across the new row to set it off from the sorted data.
             .Cells(ii, 0, ii, .ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-            ' Item Cnt1 of the sheet's qhz list goes into column Cnt1, so the list maps column by
+            ' Item Cnt1 of the sheet's al합계행 list goes into column Cnt1, so the list maps column by
             ' column from column 0.
-            For Cnt1 = 0 To qhz(ix).Count - 1
-                .Cells(.RowCount - 1, Cnt1).Text = qhz(ix)(Cnt1)
+            For Cnt1 = 0 To al합계행(ix).Count - 1
+                .Cells(.RowCount - 1, Cnt1).Text = al합계행(ix)(Cnt1)
             Next
 
         End With
@@ -266,37 +266,37 @@ Partial Public Class frmPRINT
     ''' <summary>
     ''' Index of the sheet where the last match was found; the next search starts there.
     ''' </summary>
-    Private qhf As Integer
+    Private n검색쉬트 As Integer
     ''' <summary>
     ''' One list per sheet, holding the cell texts that ev정렬 writes into the restored totals row.
     ''' </summary>
-    Private qhz() As ArrayList
+    Private al합계행() As ArrayList
     ''' <summary>
     ''' Set after a search finds nothing, so the next search restarts at sheet 0, row 0.
     ''' </summary>
-    Private qia As Boolean
+    Private is검색처음부터 As Boolean
     Private Sub ev검색(ByVal s1 As System.Object, ByVal e1 As System.EventArgs) Handles bt검색.Click
         Dim startRow As Integer = -1
         Dim startColumn As Integer = -1
         ' Starting one row below the active row keeps the search from finding the current match
         ' again.
-        Dim intTemp As Integer = fp.Sheets(qhf).ActiveRow.Index + 1
-        If qia Then
-            qhf = 0
+        Dim intTemp As Integer = fp.Sheets(n검색쉬트).ActiveRow.Index + 1
+        If is검색처음부터 Then
+            n검색쉬트 = 0
             intTemp = 0
         End If
         ' Past the last row the search moves on to the next sheet, and wraps to sheet 0 beyond the
         ' last sheet.
-        If intTemp > fp.Sheets(qhf).RowCount - 1 Then
+        If intTemp > fp.Sheets(n검색쉬트).RowCount - 1 Then
             intTemp = 0
-            qhf += 1
+            n검색쉬트 += 1
         End If
 
-        If qhf > fp.Sheets.Count - 1 Then
-            qhf = 0
+        If n검색쉬트 > fp.Sheets.Count - 1 Then
+            n검색쉬트 = 0
             intTemp = 0
         End If
-        For Cnt1 = qhf To fp.Sheets.Count - 1
+        For Cnt1 = n검색쉬트 To fp.Sheets.Count - 1
             With fp.Sheets(Cnt1)
                 ' Searches from row intTemp, column 0 through the sheet's last cell; the match
                 ' check below relies on startRow and startColumn having started at -1.
@@ -315,8 +315,8 @@ Partial Public Class frmPRINT
                     ' Scrolls so the found row sits at the top of the view, then remembers the
                     ' sheet for the next search.
                     fp.ShowRow(0, startRow, FarPoint.Win.Spread.VerticalPosition.Top)
-                    qia = False
-                    qhf = Cnt1
+                    is검색처음부터 = False
+                    n검색쉬트 = Cnt1
                     fp.Focus()
                     Exit Sub
                 End If
@@ -328,8 +328,8 @@ Partial Public Class frmPRINT
         ' When no sheet matches, the message is shown and the state is reset so the next search
         ' starts from the beginning.
         Call SIGN("더이상 검색되는 데이타가 없습니다", 2, , True, False, True)
-        qia = True
-        qhf = 0
+        is검색처음부터 = True
+        n검색쉬트 = 0
     End Sub
 
     Private Sub ev검색_keyup(ByVal s1 As System.Object, ByVal e1 As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp

@@ -160,7 +160,7 @@ Partial Public Class frmPRINT
 		cellB.DecimalPlaces = 4
 		ReDim cellS(spFIELD.GetUpperBound(0))
 		
-		qhd = spFIELD.GetUpperBound(0) + 1
+		n필드수 = spFIELD.GetUpperBound(0) + 1
 		
 		fpS.DefaultStyle.CellType = TxtCell
 		' The column count is the spFIELD rows plus the spEXTEND rows. For example, 10 field rows
@@ -175,7 +175,7 @@ Partial Public Class frmPRINT
 			fp.SetCursor(FarPoint.Win.Spread.CursorType.Normal, Cursors.IBeam)
 		End If
 		
-		For N = qhd To fpS.ColumnCount - 1
+		For N = n필드수 To fpS.ColumnCount - 1
 			fpS.Columns(N).Visible = False
 		Next 
 		
@@ -265,34 +265,34 @@ Partial Public Class frmPRINT
 		If Me.n거래처원장거래처 = 0 Then Exit Sub
 		
 		' ProcessKey, reported during input-method composition, drops edit mode. Return commits
-		' the active column through qkk.
+		' the active column through F원장행수정.
 		If e.KeyCode = Keys.ProcessKey Then
 			fp.EditMode = False
 		ElseIf e.KeyCode = Keys.Return Then
-			' The pos lookups run on each event. The 호실 column is routed to the same qkk call as
+			' The pos lookups run on each event. The 호실 column is routed to the same F원장행수정 call as
 			' 동호수. This column mapping is repeated in fp_Leave and fp_LeaveCell, so any change
 			' must be made in all three places.
 			Select Case Me.fpS.ActiveColumnIndex
 				Case pos("거래처", True)
-					Call qkk("거래처")
+					Call F원장행수정("거래처")
 				Case pos("담당자", True)
-					Call qkk("담당자")
+					Call F원장행수정("담당자")
 					
 				Case pos("동호수", True)
-					Call qkk("동호수")
+					Call F원장행수정("동호수")
 				Case pos("호실", True)
-					Call qkk("동호수")
+					Call F원장행수정("동호수")
 					
 				Case pos("입점일자", True)
-					Call qkk("입점일자")
+					Call F원장행수정("입점일자")
 				Case pos("퇴점일자", True)
-					Call qkk("퇴점일자")
+					Call F원장행수정("퇴점일자")
 				Case pos("업종", True)
-					Call qkk("업종")
+					Call F원장행수정("업종")
 				Case pos("업태", True)
-					Call qkk("업태")
+					Call F원장행수정("업태")
 				Case pos("비고", True)
-					Call qkk("비고")
+					Call F원장행수정("비고")
 					
 			End Select
 		End If
@@ -305,25 +305,25 @@ Partial Public Class frmPRINT
 		
 		Select Case fpS.ActiveColumnIndex
 			Case pos("거래처", True)
-				Call qkk("거래처")
+				Call F원장행수정("거래처")
 			Case pos("담당자", True)
-				Call qkk("담당자")
+				Call F원장행수정("담당자")
 				
 			Case pos("동호수", True)
-				Call qkk("동호수")
+				Call F원장행수정("동호수")
 			Case pos("호실", True)
-				Call qkk("동호수")
+				Call F원장행수정("동호수")
 				
 			Case pos("입점일자", True)
-				Call qkk("입점일자")
+				Call F원장행수정("입점일자")
 			Case pos("퇴점일자", True)
-				Call qkk("퇴점일자")
+				Call F원장행수정("퇴점일자")
 			Case pos("업종", True)
-				Call qkk("업종")
+				Call F원장행수정("업종")
 			Case pos("업태", True)
-				Call qkk("업태")
+				Call F원장행수정("업태")
 			Case pos("비고", True)
-				Call qkk("비고")
+				Call F원장행수정("비고")
 				
 		End Select
 		
@@ -335,35 +335,35 @@ Partial Public Class frmPRINT
 		
 		Select Case e.Column
 			Case pos("거래처", True)
-				Call qkk("거래처")
+				Call F원장행수정("거래처")
 			Case pos("담당자", True)
-				Call qkk("담당자")
+				Call F원장행수정("담당자")
 				
 			Case pos("동호수", True)
-				Call qkk("동호수")
+				Call F원장행수정("동호수")
 			Case pos("호실", True)
-				Call qkk("동호수")
+				Call F원장행수정("동호수")
 				
 			Case pos("입점일자", True)
-				Call qkk("입점일자")
+				Call F원장행수정("입점일자")
 			Case pos("퇴점일자", True)
-				Call qkk("퇴점일자")
+				Call F원장행수정("퇴점일자")
 			Case pos("업종", True)
-				Call qkk("업종")
+				Call F원장행수정("업종")
 			Case pos("업태", True)
-				Call qkk("업태")
+				Call F원장행수정("업태")
 			Case pos("비고", True)
-				Call qkk("비고")
+				Call F원장행수정("비고")
 				
 		End Select
 		
 	End Sub
 	
-	Dim qhe As Boolean
-	Dim qig As String
+	Dim is셀수정됨 As Boolean
+	Dim str수정전값 As String
 	Private Sub fp_EditChange(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.EditChange
 		If Me.n거래처원장거래처 = 0 Then Exit Sub
-		qhe = True
+		is셀수정됨 = True
 	End Sub
 	
 	Private Sub fp_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
@@ -380,7 +380,7 @@ Partial Public Class frmPRINT
 		Rrow = fpS.ActiveRowIndex
 		Rcol = fpS.ActiveColumnIndex
 		' Saves the cell text as it was before the user types.
-		qig = fpS.Cells(Rrow, Rcol).Text
+		str수정전값 = fpS.Cells(Rrow, Rcol).Text
 		
 		Edit = fp.EditingControl
 		

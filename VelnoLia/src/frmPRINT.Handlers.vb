@@ -13,7 +13,7 @@ Partial Public Class frmPRINT
     ''' <summary>
     ''' Set to True only when the form is closed through the close button, before Close runs.
     ''' </summary>
-    Dim qib As Boolean
+    Dim is종료버튼닫기 As Boolean
 
 
     '숫자만나타나게
@@ -24,7 +24,7 @@ Partial Public Class frmPRINT
     ''' The output-format items act as one radio group. Each handler unchecks the other five, checks
     ''' its own item and stores its enPrintType value as a string under frmPRINT인쇄포맷.
     ''' </summary>
-    Private Sub qks(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmCSV포맷.Click
+    Private Sub ctmCSV포맷_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmCSV포맷.Click
         With Me
             .ctm표준포맷.Checked = False
             .ctm수치포맷.Checked = False
@@ -38,7 +38,7 @@ Partial Public Class frmPRINT
     End Sub
 
 
-    Private Sub qkt(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm엑셀원본포맷.Click
+    Private Sub ctm엑셀원본포맷_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm엑셀원본포맷.Click
         With Me
             .ctm표준포맷.Checked = False
             .ctm수치포맷.Checked = False
@@ -52,7 +52,7 @@ Partial Public Class frmPRINT
                CStr(enPrintType.엑셀원본포맷))
         End With
     End Sub
-    Private Sub qku(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm엑셀원본포맷헤더.Click
+    Private Sub ctm엑셀원본포맷헤더_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm엑셀원본포맷헤더.Click
         With Me
             .ctm표준포맷.Checked = False
             .ctm수치포맷.Checked = False
@@ -73,7 +73,7 @@ Partial Public Class frmPRINT
     ''' sender program must exist in the fax folder, and the configured fax type must not be
     ''' FaxSphere_1. A fax number is then needed before anything is printed.
     ''' </summary>
-    Private Sub qkv(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt팩스.Click
+    Private Sub bt팩스_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt팩스.Click
         Dim Rtn As Integer
         Dim F As String
         Dim FaxFolder As String
@@ -113,12 +113,12 @@ Partial Public Class frmPRINT
         If F.Trim <> "" OrElse util.DATAREAD문자("FAX번호선택", F) AndAlso F.Trim <> "" Then
             '2016-08-30        '선처리 오류 발생함
             If ctm강제선긋기.Checked = False Then ctm강제선긋기_et()
-            qin(False, True, False, False)
+            F인쇄준비(False, True, False, False)
             Dim p As frmPREVIEW
             ' The preview takes its orientation, centring and three margins from the menu state
             ' and the form fields. The landscape flag is also written into the document's default
             ' page settings on the next line.
-            p = New frmPREVIEW With {.PD = qhj, .isLandScape = ctm가로인쇄.Checked, .autoCenter = ctm가운데정렬인쇄.Checked, .nOutMargV = qid, .nOutMargH = qie, .nOutMargB = qif}
+            p = New frmPREVIEW With {.PD = doc인쇄, .isLandScape = ctm가로인쇄.Checked, .autoCenter = ctm가운데정렬인쇄.Checked, .nOutMargV = qid, .nOutMargH = n원본여백Left, .nOutMargB = n원본여백Right}
             p.PD.DefaultPageSettings.Landscape = ctm가로인쇄.Checked
             '2013-12-27
             '견적서/계산서/멀티쉬트가 아니면(스프레드 내역서짜린경우)
@@ -140,7 +140,7 @@ Partial Public Class frmPRINT
             End If
 
             ' The two config writes, Print and the fax count share one Try. Any exception skips
-            ' the count and is shown in a message box. qio runs in Finally whether printing
+            ' the count and is shown in a message box. F화면복원 runs in Finally whether printing
             ' succeeded or not.
             Try
                 util.cfg팩스("EasyFax", "팩스", "OutputFax", "팩스주소")
@@ -153,7 +153,7 @@ Partial Public Class frmPRINT
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "팩스자동화 오류")
             Finally
-                qio()
+                F화면복원()
             End Try
         End If
 
@@ -162,7 +162,7 @@ Partial Public Class frmPRINT
     ''' Runs the same paid-member check as faxing but tests for a different executable. It then
     ''' reads the sender number and sender message from the fax settings.
     ''' </summary>
-    Private Sub qkw(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm팩스요금.Click
+    Private Sub ctm팩스요금_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm팩스요금.Click
 
         Dim ORI_FAX_NUM As String
         Dim ORI_MSG As String
@@ -194,7 +194,7 @@ Partial Public Class frmPRINT
 
     End Sub
 
-    Private Sub qkx(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm클립보드.Click
+    Private Sub ctm클립보드_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm클립보드.Click
         Dim i_Last As Integer     '마지막컬럼
         Dim C As Integer
 
@@ -243,31 +243,31 @@ Partial Public Class frmPRINT
         MsgBox("클립보드 복사가 완료되었습니다." & vbCrLf & "MS-엑셀을 실행한 후 Ctrl+V키로 붙여넣으세요", MsgBoxStyle.OkOnly)
     End Sub
 
-    Private Sub qky(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm디폴트.Click
+    Private Sub ctm디폴트_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm디폴트.Click
         If MsgBox("기본 설정으로 초기화하시겠습니까?", MsgBoxStyle.YesNo, "확인") = MsgBoxResult.No Then Exit Sub
 
         ' Runs only after the user confirms with Yes.
         F로딩초기화(True)
     End Sub
 
-    Private Sub qkz(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색법도움말.Click
+    Private Sub bt검색법도움말_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색법도움말.Click
         Dim p = New QNAhelp
         p.url = UtilWebService.url_Help(1288)
         p.Show()
     End Sub
 
-    Private Sub qla(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F모달창카운트감소(ByVal sender As Object, ByVal e As System.EventArgs)
         config.x모달창카운트 -= 1
     End Sub
 
-    Private Sub qlb(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm최근이메일발송내역조회.Click
+    Private Sub ctm최근이메일발송내역조회_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm최근이메일발송내역조회.Click
         MainUt.F최근이메일발송내역조회()
     End Sub
 
 
     '스프레드에서 두줄로 셀 내용을 표현할것인지
     '체크박스로 설정한다
-    Private Sub qlc()
+    Private Sub F셀두줄표현()
         Dim i_Sht As Integer
         Dim r As Integer
         Dim c As Integer
@@ -308,17 +308,17 @@ Partial Public Class frmPRINT
             Next i_Sht
         End With
     End Sub
-    Private Sub qld(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm셀내용길때두줄표현.Click
+    Private Sub ctm셀내용길때두줄표현_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm셀내용길때두줄표현.Click
 
-        ' The item is toggled before qlc runs because qlc reads its Checked state.
+        ' The item is toggled before F셀두줄표현 runs because F셀두줄표현 reads its Checked state.
         If ctm셀내용길때두줄표현.Checked = True Then
             ctm셀내용길때두줄표현.Checked = False
         Else
             ctm셀내용길때두줄표현.Checked = True
         End If
-        qlc()
+        F셀두줄표현()
     End Sub
-    Private Sub qle(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm셀복사.Click
+    Private Sub ctm셀복사_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm셀복사.Click
         Dim ir As Integer
         Dim str셀내용 As String
         ir = fp.ActiveSheetIndex
@@ -371,31 +371,31 @@ Partial Public Class frmPRINT
         End If
 
         If ctm셀높이자동조정.Checked = True Then
-            qli()
+            F셀높이조정()
         End If
     End Sub
 
-    Private Sub qlg(ByVal sender As Object, ByVal e As System.EventArgs) Handles btPDF.Click
-        ' The PDF export stops when frmEMAIL.F이미지파일삭제 returns False. The flag is set before qis so
-        ' qis runs with it already True.
+    Private Sub btPDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btPDF.Click
+        ' The PDF export stops when frmEMAIL.F이미지파일삭제 returns False. The flag is set before F미리보기출력 so
+        ' F미리보기출력 runs with it already True.
         If frmEMAIL.F이미지파일삭제() = False Then Exit Sub
 
         isPDF출력중 = True
-        qis(True, True, False)
+        F미리보기출력(True, True, False)
     End Sub
 
-    Private Sub qlh(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm셀높이자동조정.Click
-        ' After toggling, qli runs. When the item is turned off, qli exits early, so the rows keep
+    Private Sub ctm셀높이자동조정_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm셀높이자동조정.Click
+        ' After toggling, F셀높이조정 runs. When the item is turned off, F셀높이조정 exits early, so the rows keep
         ' the heights they already have.
         If ctm셀높이자동조정.Checked = True Then
             ctm셀높이자동조정.Checked = False
         Else
             ctm셀높이자동조정.Checked = True
         End If
-        qli()
+        F셀높이조정()
 
     End Sub
-    Private Sub qli()
+    Private Sub F셀높이조정()
         Dim i_Row As Integer
         Dim i_Sht As Integer
 
@@ -419,8 +419,8 @@ Partial Public Class frmPRINT
 
         Next i_Sht
     End Sub
-    Private Sub qlj(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt종료.Click
-        qib = True
+    Private Sub bt종료_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt종료.Click
+        is종료버튼닫기 = True
         Me.Close()
     End Sub
 
@@ -430,9 +430,9 @@ Partial Public Class frmPRINT
     ''' </summary>
     Private Sub bt액셀출력_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt액셀출력.Click
         If ctm수치포맷.Checked Then
-            qjt()
+            fpExcel수치포맷()
         ElseIf ctm표준포맷2_xml엑셀.Checked Then
-            qjs()
+            fpExcel표준포맷2()
         ElseIf ctm엑셀원본포맷.Checked And is그대로찍기모드 Then
             fpExcel그대로찍기()
         ElseIf ctm엑셀원본포맷.Checked Then
@@ -445,16 +445,16 @@ Partial Public Class frmPRINT
     End Sub
 
     ''' <summary>
-    ''' Shows the page dialog with the margins the list is printed with (qid top, qie left, qif
+    ''' Shows the page dialog with the margins the list is printed with (qid top, n원본여백Left left, n원본여백Right
     ''' right and bottom); OK makes the chosen ones the margins of the next print.
     ''' </summary>
     Private Sub bt여백_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt여백.Click
         PageDlg.PageSettings = New System.Drawing.Printing.PageSettings
-        PageDlg.PageSettings.Margins = New System.Drawing.Printing.Margins(qie, qif, qid, qif)
+        PageDlg.PageSettings.Margins = New System.Drawing.Printing.Margins(n원본여백Left, n원본여백Right, qid, n원본여백Right)
         If PageDlg.ShowDialog() = DialogResult.OK Then
             qid = PageDlg.PageSettings.Margins.Top
-            qie = PageDlg.PageSettings.Margins.Left
-            qif = PageDlg.PageSettings.Margins.Right
+            n원본여백Left = PageDlg.PageSettings.Margins.Left
+            n원본여백Right = PageDlg.PageSettings.Margins.Right
         End If
     End Sub
 
@@ -484,7 +484,7 @@ Partial Public Class frmPRINT
 
     End Sub
 
-    Private Sub qlk(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm표준포맷눈금선인쇄.Click
+    Private Sub ctm표준포맷눈금선인쇄_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm표준포맷눈금선인쇄.Click
         ' The stored value and the check mark change together, so the menu and the setting stay in
         ' step.
         If ctm표준포맷눈금선인쇄.Checked = True Then

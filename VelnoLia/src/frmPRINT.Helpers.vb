@@ -44,7 +44,7 @@ Partial Public Class frmPRINT
     ''' The title parts written across the first row of the Excel sheet: the print title followed by
     ''' each sub-title, as the window title joins them.
     ''' </summary>
-    Private Sub qjq(ByRef S타이틀() As String)
+    Private Sub F엑셀타이틀(ByRef S타이틀() As String)
         Dim al As New List(Of String)
         al.Add(str출력제목)
         If SubTitle IsNot Nothing Then al.AddRange(SubTitle)

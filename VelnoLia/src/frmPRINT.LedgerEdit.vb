@@ -16,14 +16,14 @@ Partial Public Class frmPRINT
     ''' <summary>
     ''' Recomputes the active ledger grid row for the edit kind passed in a, logs a copy of the
     ''' stored 잔액원장 row as an audit entry, updates the matching 거래원장 record and then rebuilds the
-    ''' grid's derived rows. Control runs in this order: guard checks on qhe and the row key, an
+    ''' grid's derived rows. Control runs in this order: guard checks on is셀수정됨 and the row key, an
     ''' optional confirm, cell reads by column title through pos, per-kind recalculation of display
     ''' cells, inventory helpers UpdateItemAmount and UpdateActAmount when an item is present, the audit insert, the update,
     ''' daily settlement and MISUCHECK, and finally balance, total-row and lock refresh. State is
-    ''' shared with the rest of the form through fpS, qhe, qig and qhd, and the active cell must be
+    ''' shared with the rest of the form through fpS, is셀수정됨, str수정전값 and n필드수, and the active cell must be
     ''' on the edited row when this is called.
     ''' </summary>
-    Private Function qkk(ByVal a As String) As Boolean
+    Private Function F원장행수정(ByVal a As String) As Boolean
 
         Dim 거래처코드, 거래처번호, buncd, 구분, itemcode, i As Integer
         Dim potnbr, jakc, 거래처명, rev, zLine, zReadTwo As String
@@ -37,15 +37,15 @@ Partial Public Class frmPRINT
         Dim cc As Integer = fpS.ActiveColumnIndex
         Dim curText As String = fpS.Cells(cr, cc).Text
         거래처코드 = fpS.Cells(cr, pos("거래처번호", True)).Value
-        ' Nothing happens unless qhe is set and the row has a non-zero key in the 거래처번호 column;
+        ' Nothing happens unless is셀수정됨 is set and the row has a non-zero key in the 거래처번호 column;
         ' this key identifies the stored record for the rest of the method.
-        If qhe = False Or 거래처코드 = 0 Then Return False
-        ' When the cell text differs from qig and the config value is 1, the user must confirm.
-        ' Answering No puts qig back into the cell and clears qhe, so nothing is saved.
-        If qig <> curText Then
+        If is셀수정됨 = False Or 거래처코드 = 0 Then Return False
+        ' When the cell text differs from str수정전값 and the config value is 1, the user must confirm.
+        ' Answering No puts str수정전값 back into the cell and clears is셀수정됨, so nothing is saved.
+        If str수정전값 <> curText Then
             If util.cfg숫자("등표분류변경후저장여부", "등표", "") = 1 Then
                 If MsgBox("분류를 변경한후 바로 저장하여야 합니다." & vbCrLf & "변경되었습니다. 저장하시겠습니까?", vbYesNo, "같은년월의 거래처가 존재합니다.") = MsgBoxResult.No Then
-                    qhe = False : fpS.Cells(cr, cc).Value = qig
+                    is셀수정됨 = False : fpS.Cells(cr, cc).Value = str수정전값
                     Return False
                 End If
             End If
@@ -335,12 +335,12 @@ Partial Public Class frmPRINT
             fpS.Cells(i, 0, i, fpS.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 1, False, True, False, False)
             fpS.Cells(i, 0).Text = zLine + VelnoLia.util.TRG(ap수금내역, config.xxPICGUM, "UP") : fpS.Cells(i, 0).ColumnSpan = fpS.Columns.Count
         End If
-        ' Rows whose 입출고구분 is 0 get columns 0 to qhd-1 locked. Afterwards qhe is cleared and the
+        ' Rows whose 입출고구분 is 0 get columns 0 to n필드수-1 locked. Afterwards is셀수정됨 is cleared and the
         ' cursor is put back on cr, cc and scrolled into view.
         For i = 0 To fpS.RowCount - 1
-            거래처코드 = fpS.Cells(i, pos("입출고구분", True)).Value : If 거래처코드 = 0 Then fpS.Cells(i, 0, i, qhd - 1).Locked = True
-        Next : qhe = False : fpS.SetActiveCell(cr, cc) : fpS.AddSelection(cr, cc, 1, 1) : fp.ShowRow(0, cr, FarPoint.Win.Spread.VerticalPosition.Center)
-        Return qkk
+            거래처코드 = fpS.Cells(i, pos("입출고구분", True)).Value : If 거래처코드 = 0 Then fpS.Cells(i, 0, i, n필드수 - 1).Locked = True
+        Next : is셀수정됨 = False : fpS.SetActiveCell(cr, cc) : fpS.AddSelection(cr, cc, 1, 1) : fp.ShowRow(0, cr, FarPoint.Win.Spread.VerticalPosition.Center)
+        Return F원장행수정
     End Function
 
 End Class

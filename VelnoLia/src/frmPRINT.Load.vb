@@ -17,10 +17,10 @@ Partial Public Class frmPRINT
     Inherits System.Windows.Forms.Form
 
     Private qhc As String
-    Private qhg As String
-    Private qhh As String = "", qhi As String = ""
-    Private qho As Boolean
-    Private qid, qie, qif As Integer
+    Private str폼위치 As String
+    Private key폼위치 As String = "", str폼위치기본값 As String = ""
+    Private is폼위치적용 As Boolean
+    Private qid, n원본여백Left, n원본여백Right As Integer
 
     ''' <summary>
     ''' In 그대로찍기 mode nothing is saved on close; otherwise print settings are saved unless PDF
@@ -67,14 +67,14 @@ Partial Public Class frmPRINT
         ' Incremented on every setup call, including the one from F즉시인쇄.
         x모달창카운트 = x모달창카운트 + 1
 
-        ' This mode only loads the three original margins into qid, qie and qif and checks the
+        ' This mode only loads the three original margins into qid, n원본여백Left and n원본여백Right and checks the
         ' centring and original Excel format menus, then returns before permissions, title, layout
         ' and logging.
         If is그대로찍기모드 Then
             ctm엑셀원본포맷.Checked = True
             qid = cfg숫자(PG인쇄환경, 원본여백TOP, "")
-            qie = cfg숫자(PG인쇄환경, 원본여백LEFT, "")
-            qif = cfg숫자(PG인쇄환경, 원본여백RIGHT, "")
+            n원본여백Left = cfg숫자(PG인쇄환경, 원본여백LEFT, "")
+            n원본여백Right = cfg숫자(PG인쇄환경, 원본여백RIGHT, "")
             ctm가운데정렬인쇄.Checked = True
 
             Exit Sub
@@ -130,15 +130,15 @@ Partial Public Class frmPRINT
         ' For example, 10 rows with 3 of 5 columns visible appends "(행:10 칼럼:3) ▼".
         Me.Text = Me.Text & "(행:" & PSTR(fpS.RowCount) & " 칼럼:" & PSTR(cnt출력칼럼) & ") ▼"
 
-        ' A blank or whitespace-only stored value falls back to qhi.
-        qhg = cfgRead(qhh, qhi, "")
-        If qhg.Trim() = "" Then qhg = qhi
+        ' A blank or whitespace-only stored value falls back to str폼위치기본값.
+        str폼위치 = cfgRead(key폼위치, str폼위치기본값, "")
+        If str폼위치.Trim() = "" Then str폼위치 = str폼위치기본값
 
-        ' Fixed-width fields are cut from qhg at characters 9–13, 14–18, 5–8 and 1–4, each parsed
+        ' Fixed-width fields are cut from str폼위치 at characters 9–13, 14–18, 5–8 and 1–4, each parsed
         ' with drVAL.
-        MainUt.F폼조정_독립(Me, CInt(drVAL(SUBS(qhg, 9, 5), True)), CInt(drVAL(SUBS(qhg, 14, 5), True)), CInt(drVAL(SUBS(qhg, 5, 4), True)), CInt(drVAL(SUBS(qhg, 1, 4), True)), False)
+        MainUt.F폼조정_독립(Me, CInt(drVAL(SUBS(str폼위치, 9, 5), True)), CInt(drVAL(SUBS(str폼위치, 14, 5), True)), CInt(drVAL(SUBS(str폼위치, 5, 4), True)), CInt(drVAL(SUBS(str폼위치, 1, 4), True)), False)
 
-        Me.qho = True
+        Me.is폼위치적용 = True
         ' Guards SetActiveCell and AddSelection on an empty sheet.
         If fpS.RowCount > 0 Then
             fpS.SetActiveCell(0, 0)

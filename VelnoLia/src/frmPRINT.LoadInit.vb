@@ -155,7 +155,7 @@ Partial Public Class frmPRINT
 		
 		If SUBS(str환경폰트, 51, 1) = "1" Then
 			ctm셀내용길때두줄표현.Checked = True
-			qlc()
+			F셀두줄표현()
 		End If
 		
 		If SUBS(str환경폰트, 52, 1) = "1" Then

@@ -6,7 +6,7 @@ Partial Public Class frmPRINT
 #Region "인쇄관련 코드"
     ''' <summary>
     ''' These menu items act as independent on/off toggles, except the four font-size items, which
-    ''' behave as one group. qin reads their Checked states each time a print job is prepared, so
+    ''' behave as one group. F인쇄준비 reads their Checked states each time a print job is prepared, so
     ''' changing a toggle affects only the next job.
     ''' </summary>
     Friend WithEvents ctm행번호 As MenuItem
@@ -16,17 +16,17 @@ Partial Public Class frmPRINT
 #End Region
 
     ''' <summary>
-    ''' qin replaces this with a new ListDoc on every call, so no page state carries over from one
+    ''' F인쇄준비 replaces this with a new ListDoc on every call, so no page state carries over from one
     ''' job to the next.
     ''' </summary>
-    Dim qhj As ListDoc
+    Dim doc인쇄 As ListDoc
     ''' <summary>
-    ''' qin prepares one job. It saves the on-screen font in qic, restyles the spreads from the menu
+    ''' F인쇄준비 prepares one job. It saves the on-screen font in fnt화면폰트, restyles the spreads from the menu
     ''' toggles, and builds a fresh ListDoc from the form's flags. Because it changes the visible
-    ''' spreads, every caller runs qio afterwards to put the screen back.
+    ''' spreads, every caller runs F화면복원 afterwards to put the screen back.
     ''' </summary>
-    Private Sub qin(ByVal is이메일 As Boolean, ByVal is팩스 As Boolean, ByVal is문자발송 As Boolean, ByVal isPDF작성only As Boolean)
-        qic = fp.Font
+    Private Sub F인쇄준비(ByVal is이메일 As Boolean, ByVal is팩스 As Boolean, ByVal is문자발송 As Boolean, ByVal isPDF작성only As Boolean)
+        fnt화면폰트 = fp.Font
         ' A page range of 1 to 99999 covers every page of any realistic document.
         config.PageStart = 1
         config.PageEnd = 99999
@@ -58,21 +58,21 @@ Partial Public Class frmPRINT
 
         ' ListDoc receives the main spread, the approval spread and the supplier spread, and every
         ' setting below is copied onto it.
-        qhj = New ListDoc(Me.fp, Me.Fp결재, Me.Fp공급자)
-        Me.qhj.is복수공급자로표시 = Me.is복수공급자로표시
-        Me.qhj.is이메일 = is이메일
-        Me.qhj.is팩스 = is팩스
-        Me.qhj.is문자발송 = is문자발송
+        doc인쇄 = New ListDoc(Me.fp, Me.Fp결재, Me.Fp공급자)
+        Me.doc인쇄.is복수공급자로표시 = Me.is복수공급자로표시
+        Me.doc인쇄.is이메일 = is이메일
+        Me.doc인쇄.is팩스 = is팩스
+        Me.doc인쇄.is문자발송 = is문자발송
 
-        Me.qhj.isPDF작성only = isPDF작성only
+        Me.doc인쇄.isPDF작성only = isPDF작성only
 
-        Me.qhj.p주문번호 = Me.c주문번호
-        Me.qhj.p이메일거래처 = Me.p이메일거래처
-        Me.qhj.p상호 = Me.p상호
-        Me.qhj.p휴대폰 = Me.p휴대폰
-        Me.qhj.n거래처별_복수공급자 = Me.n거래처별_복수공급자
+        Me.doc인쇄.p주문번호 = Me.c주문번호
+        Me.doc인쇄.p이메일거래처 = Me.p이메일거래처
+        Me.doc인쇄.p상호 = Me.p상호
+        Me.doc인쇄.p휴대폰 = Me.p휴대폰
+        Me.doc인쇄.n거래처별_복수공급자 = Me.n거래처별_복수공급자
 
-        Me.qhj.DefaultPageSettings.Color = Me.ctm컬러.Checked
+        Me.doc인쇄.DefaultPageSettings.Color = Me.ctm컬러.Checked
         Dim 임시 As String
 
         ' The mini printer is read from its own config key, so receipt-style output can target a
@@ -90,13 +90,13 @@ Partial Public Class frmPRINT
         ' printer it was created with.
         If Not util.F프린터체크(임시) Then
         Else
-            qhj.PrinterSettings.PrinterName = 임시
+            doc인쇄.PrinterSettings.PrinterName = 임시
         End If
 
 
         ' Size changes are relative to the current font. From 10pt, "small" gives 9pt, "large"
         ' gives 11pt and "very small" gives 8pt. "Same as screen" matches no branch and leaves the
-        ' font unchanged. qio restores the original from qic.
+        ' font unchanged. F화면복원 restores the original from fnt화면폰트.
         If ctm작게.Checked Then
             fp.Font = New Font(fp.Font.Name, fp.Font.SizeInPoints - 1, fp.Font.Style, GraphicsUnit.Point)
         ElseIf ctm크게.Checked Then
@@ -154,51 +154,51 @@ Partial Public Class frmPRINT
         FpS공급자.Cells(4, 2).Text = VatUtil.sv공급자대체("업태", "", "", False, 0)
         FpS공급자.Cells(4, 4).Text = VatUtil.sv공급자대체("종목", "", "", False, 0)
 
-        Me.qhj.is그대로찍기모드 = Me.is그대로찍기모드
-        Me.qhj.is견적서 = Me.is견적서
-        Me.qhj.is청구서 = Me.is청구서
-        Me.qhj.is계산서 = Me.is계산서
-        Me.qhj.is헤더 = Me.is헤더
-        Me.qhj.is일반멀티쉬트 = Me.is일반멀티쉬트
-        Me.qhj.is미니프린터 = Me.is미니프린터
+        Me.doc인쇄.is그대로찍기모드 = Me.is그대로찍기모드
+        Me.doc인쇄.is견적서 = Me.is견적서
+        Me.doc인쇄.is청구서 = Me.is청구서
+        Me.doc인쇄.is계산서 = Me.is계산서
+        Me.doc인쇄.is헤더 = Me.is헤더
+        Me.doc인쇄.is일반멀티쉬트 = Me.is일반멀티쉬트
+        Me.doc인쇄.is미니프린터 = Me.is미니프린터
 
 
-        Me.qhj.Title = Me.Title
-        Me.qhj.SubTitle = Me.SubTitle
-        Me.qhj.a복수쉬트Title = Me.a복수쉬트Title
+        Me.doc인쇄.Title = Me.Title
+        Me.doc인쇄.SubTitle = Me.SubTitle
+        Me.doc인쇄.a복수쉬트Title = Me.a복수쉬트Title
 
 
-        Me.qhj.isLandScape = Me.ctm가로인쇄.Checked
+        Me.doc인쇄.isLandScape = Me.ctm가로인쇄.Checked
         ' The approval box prints only when the caller allows it and the user has left the menu
         ' item checked.
-        Me.qhj.is결재란인쇄 = Me.ctm결재.Checked And Me.is결재란인쇄
+        Me.doc인쇄.is결재란인쇄 = Me.ctm결재.Checked And Me.is결재란인쇄
 
-        Me.qhj.is공급자인쇄 = Me.is공급자인쇄
+        Me.doc인쇄.is공급자인쇄 = Me.is공급자인쇄
 
-        Me.qhj.is갑지을지 = Me.is갑지을지
-        Me.qhj.is인쇄일시표시 = Me.is인쇄일시표시
-
-
-        Me.qhj.autoCenter = Me.ctm가운데정렬인쇄.Checked
-        Me.qhj.autoShrink = Me.ctm자동항목조정.Checked
+        Me.doc인쇄.is갑지을지 = Me.is갑지을지
+        Me.doc인쇄.is인쇄일시표시 = Me.is인쇄일시표시
 
 
-        ' The margins come from qid, qie and qif. The same three values are also given to
+        Me.doc인쇄.autoCenter = Me.ctm가운데정렬인쇄.Checked
+        Me.doc인쇄.autoShrink = Me.ctm자동항목조정.Checked
+
+
+        ' The margins come from qid, n원본여백Left and n원본여백Right. The same three values are also given to
         ' frmPREVIEW, so the preview and ListDoc lay out pages alike.
-        Me.qhj.nOutMargV = Me.qid
-        Me.qhj.nOutMargH = Me.qie
-        Me.qhj.nOutMargB = Me.qif
-        Me.qhj.al도장 = Me.arr도장위치
+        Me.doc인쇄.nOutMargV = Me.qid
+        Me.doc인쇄.nOutMargH = Me.n원본여백Left
+        Me.doc인쇄.nOutMargB = Me.n원본여백Right
+        Me.doc인쇄.al도장 = Me.arr도장위치
 
-        Me.qhj.is소제목공통폰트적용 = Me.is소제목공통폰트적용
+        Me.doc인쇄.is소제목공통폰트적용 = Me.is소제목공통폰트적용
 
     End Sub
     ''' <summary>
-    ''' qio undoes qin's changes for on-screen display. It restores the saved font, chooses the skin
+    ''' F화면복원 undoes F인쇄준비's changes for on-screen display. It restores the saved font, chooses the skin
     ''' from the configured screen colour rather than from the print menu, and re-shows columns.
     ''' </summary>
-    Private Sub qio()
-        Me.fp.Font = qic
+    Private Sub F화면복원()
+        Me.fp.Font = fnt화면폰트
 
 
         For i As Integer = 0 To fp.Sheets.Count - 1
@@ -214,12 +214,12 @@ Partial Public Class frmPRINT
 
             If ctm강제선긋기.Checked Then ctm강제선긋기_et()
 
-            ' Columns 0 to qhd-1 are made visible again unless their index is listed in
+            ' Columns 0 to n필드수-1 are made visible again unless their index is listed in
             ' ColVisualFalse. When that list is empty, column visibility is left as the print run
             ' left it.
             If Me.ColVisualFalse.Count > 0 Then
 
-                For j As Integer = 0 To Me.qhd - 1
+                For j As Integer = 0 To Me.n필드수 - 1
                     If Me.ColVisualFalse.IndexOf(j) = -1 Then
                         fpS.Columns(j).Visible = True
                     End If
@@ -227,7 +227,7 @@ Partial Public Class frmPRINT
             End If
 
             ' Grid lines are only hidden again here. When is그리드 is true, the horizontal line stays
-            ' as qin set it from ctm그리드.
+            ' as F인쇄준비 set it from ctm그리드.
             If Me.is그리드 = False Then
                 fpS.VerticalGridLine = New GridLine(GridLineType.None, System.Drawing.SystemColors.Control)
                 fpS.HorizontalGridLine = New GridLine(GridLineType.None, System.Drawing.SystemColors.Control)
@@ -237,8 +237,8 @@ Partial Public Class frmPRINT
 
 
     ''' <summary>
-    ''' Direct print runs the checks, calls qin, and configures a frmPREVIEW that is never shown.
-    ''' Its document is printed straight to the printer, and qio then restores the screen.
+    ''' Direct print runs the checks, calls F인쇄준비, and configures a frmPREVIEW that is never shown.
+    ''' Its document is printed straight to the printer, and F화면복원 then restores the screen.
     ''' </summary>
     Public Sub bt즉시인쇄_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt즉시인쇄.Click
         If PrinterSettings.InstalledPrinters.Count = 0 Then
@@ -246,10 +246,10 @@ Partial Public Class frmPRINT
             Return
         End If
 
-        ' If qjm returns False, the method stops before qin has changed anything, so no restore is
+        ' If qjm returns False, the method stops before F인쇄준비 has changed anything, so no restore is
         ' needed.
         If Me.qjm() = False Then Return
-        Me.qin(False, False, False, False)
+        Me.F인쇄준비(False, False, False, False)
         Dim 임시 As String
         If Me.is미니프린터 Then
             임시 = util.cfgRead("printerPath", "", "").TrimEnd '임시 
@@ -257,13 +257,13 @@ Partial Public Class frmPRINT
             임시 = util.cfgRead("printer", "", "").TrimEnd  '임시 
         End If
         Dim F As New frmPREVIEW
-        F.PD = Me.qhj
+        F.PD = Me.doc인쇄
 
         F.isLandScape = ctm가로인쇄.Checked
         F.autoCenter = ctm가운데정렬인쇄.Checked
         F.nOutMargV = Me.qid
-        F.nOutMargH = Me.qie
-        F.nOutMargB = Me.qif
+        F.nOutMargH = Me.n원본여백Left
+        F.nOutMargB = Me.n원본여백Right
         F.PD.DefaultPageSettings.Landscape = ctm가로인쇄.Checked
         ' Middle-range printing is enabled for every document type except quotes, tax invoices and
         ' generic multi-sheet documents.
@@ -277,7 +277,7 @@ Partial Public Class frmPRINT
         Dim i As Integer
         bDone = True
         ' A valid configured printer skips the print dialog entirely. Otherwise the dialog is
-        ' shown; if the user cancels, nothing prints, but qio still runs below.
+        ' shown; if the user cancels, nothing prints, but F화면복원 still runs below.
         If util.F프린터체크(임시) Then
             F.PD.PrinterSettings.PrinterName = 임시
         Else
@@ -307,40 +307,40 @@ Partial Public Class frmPRINT
             Next
         End If
 
-        ' qio runs after success, cancel or failure alike, because qin has always changed the
+        ' F화면복원 runs after success, cancel or failure alike, because F인쇄준비 has always changed the
         ' screen by this point.
-        Me.qio()
+        Me.F화면복원()
 
     End Sub
 
-    Private Sub qip(ByVal sender As Object, ByVal e As EventArgs) Handles bt미리보기.Click
+    Private Sub bt미리보기_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt미리보기.Click
         ' Preview only: no e-mail, PDF-only or text-message mode.
-        qis(False, False, False)
+        F미리보기출력(False, False, False)
     End Sub
 
     '이메일
-    Private Sub qiq(ByVal sender As Object, ByVal e As EventArgs) Handles bt메일.Click
+    Private Sub bt메일_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt메일.Click
         ' Both sending paths stop if frmEMAIL.F이미지파일삭제 reports failure.
         If frmEMAIL.F이미지파일삭제() = False Then Return
-        qis(True, False, False)
+        F미리보기출력(True, False, False)
     End Sub
 
-    Private Sub qir(ByVal sender As Object, ByVal e As EventArgs) Handles bt휴대폰문자송신.Click
+    Private Sub bt휴대폰문자송신_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt휴대폰문자송신.Click
         If frmEMAIL.F이미지파일삭제() = False Then Return
 
         Dim 문자 = New SMSlogin
         ' Text sending proceeds only after the SMS server login succeeds.
         If 문자.SMS자동서버로그인(True) = False Then Return
-        qis(False, False, True)
+        F미리보기출력(False, False, True)
     End Sub
 
 
     ''' <summary>
-    ''' qis is the shared path for preview, e-mail, text message and PDF-only output. It prepares
-    ''' the job with qin, passes the mode flags and recipient to a modal frmPREVIEW, and then
+    ''' F미리보기출력 is the shared path for preview, e-mail, text message and PDF-only output. It prepares
+    ''' the job with F인쇄준비, passes the mode flags and recipient to a modal frmPREVIEW, and then
     ''' restores the screen.
     ''' </summary>
-    Private Sub qis(ByVal is이메일 As Boolean, Optional ByVal isPDF작성only As Boolean = False, Optional ByVal is문자발송 As Boolean = False)
+    Private Sub F미리보기출력(ByVal is이메일 As Boolean, Optional ByVal isPDF작성only As Boolean = False, Optional ByVal is문자발송 As Boolean = False)
         If PrinterSettings.InstalledPrinters.Count = 0 Then
             MsgBox("설치된 프린터가 없습니다.", MsgBoxStyle.Critical, "Warning")
             Return
@@ -350,7 +350,7 @@ Partial Public Class frmPRINT
         Me.Cursor = Cursors.WaitCursor
 
         ' The fax flag is always False on this path.
-        Me.qin(is이메일, False, is문자발송, isPDF작성only)
+        Me.F인쇄준비(is이메일, False, is문자발송, isPDF작성only)
 
         Dim 임시 As String
 
@@ -365,22 +365,22 @@ Partial Public Class frmPRINT
 
         If Not util.F프린터체크(임시) Then
         Else
-            qhj.PrinterSettings.PrinterName = 임시
+            doc인쇄.PrinterSettings.PrinterName = 임시
         End If
 
         ' Landscape is written into the document's default page settings as well as into
         ' frmPREVIEW, so both agree on orientation.
-        qhj.DefaultPageSettings.Landscape = Me.ctm가로인쇄.Checked
+        doc인쇄.DefaultPageSettings.Landscape = Me.ctm가로인쇄.Checked
 
 
-        F.PD = Me.qhj
+        F.PD = Me.doc인쇄
         F.isLandScape = Me.ctm가로인쇄.Checked
 
 
         F.autoCenter = Me.ctm가운데정렬인쇄.Checked
         F.nOutMargV = Me.qid
-        F.nOutMargH = Me.qie
-        F.nOutMargB = Me.qif
+        F.nOutMargH = Me.n원본여백Left
+        F.nOutMargB = Me.n원본여백Right
         F.is이메일 = is이메일
         F.is문자발송 = is문자발송
         F.isPDF작성only = isPDF작성only
@@ -393,24 +393,24 @@ Partial Public Class frmPRINT
             F.is중간범위인쇄 = True
         End If
         ' The preview is modal, so nothing below runs until it closes. In PDF-only mode the whole
-        ' form closes and qio is not called; otherwise the screen is restored and the cursor
+        ' form closes and F화면복원 is not called; otherwise the screen is restored and the cursor
         ' reset.
         F.ShowDialog()
         F.Dispose()
         If isPDF작성only Then
             Me.Close()
         Else
-            Me.qio()
+            Me.F화면복원()
             Me.Cursor = Cursors.Arrow
         End If
     End Sub
 
-    Private Sub qit(ByVal sender As Object, ByVal e As EventArgs) Handles bt인쇄환경.Click
+    Private Sub bt인쇄환경_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt인쇄환경.Click
         ' Opens the settings context menu 15 pixels right of and below the button's top-left
         ' corner.
         Me.ct환경.Show(Me.bt인쇄환경, New System.Drawing.Point(15, 15))
     End Sub
-    Private Sub qiu(ByVal sender As Object, ByVal e As EventArgs) Handles ctm폰트.Click
+    Private Sub ctm폰트_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm폰트.Click
         ' The chosen font replaces the spread font. For a statement of transactions (거래명세서)
         ' printed as a generic multi-sheet document, it is also set on every cell of every sheet,
         ' so all cells take the new font. Name, size and style are saved to config.
@@ -433,10 +433,10 @@ Partial Public Class frmPRINT
     End Sub
 
     ''' <summary>
-    ''' Toggles orientation, mirrors it into pi인쇄정보 and calls ev자동항목조정. qin and qis read the same menu state
+    ''' Toggles orientation, mirrors it into pi인쇄정보 and calls ev자동항목조정. F인쇄준비 and F미리보기출력 read the same menu state
     ''' when the job is built.
     ''' </summary>
-    Private Sub qiv(ByVal sender As Object, ByVal e As EventArgs) Handles ctm가로인쇄.Click
+    Private Sub ctm가로인쇄_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm가로인쇄.Click
         If Me.ctm가로인쇄.Checked Then
             Me.ctm가로인쇄.Checked = False
         Else
@@ -449,7 +449,7 @@ Partial Public Class frmPRINT
         End If
         Me.ev자동항목조정()
     End Sub
-    Private Sub qiw(ByVal sender As Object, ByVal e As EventArgs) Handles ctm가운데정렬인쇄.Click
+    Private Sub ctm가운데정렬인쇄_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm가운데정렬인쇄.Click
         If Me.ctm가운데정렬인쇄.Checked Then
             Me.ctm가운데정렬인쇄.Checked = False
         Else
@@ -458,9 +458,9 @@ Partial Public Class frmPRINT
     End Sub
     ''' <summary>
     ''' The approval toggle is not saved to config. It lasts only as long as this form and is ANDed
-    ''' with is결재란인쇄 in qin.
+    ''' with is결재란인쇄 in F인쇄준비.
     ''' </summary>
-    Private Sub qix(ByVal sender As Object, ByVal e As EventArgs) Handles ctm결재.Click
+    Private Sub ctm결재_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm결재.Click
         If Me.ctm결재.Checked Then
             Me.ctm결재.Checked = False
         Else
@@ -470,7 +470,7 @@ Partial Public Class frmPRINT
     ''' <summary>
     ''' Saves 1 or 0 to config and applies the new state to pi인쇄정보.ShowRowHeaders.
     ''' </summary>
-    Private Sub qiy(ByVal sender As Object, ByVal e As EventArgs) Handles ctm행번호.Click
+    Private Sub ctm행번호_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm행번호.Click
         If Me.ctm행번호.Checked Then
             util.cfg("행번호", 0)
             Me.ctm행번호.Checked = False
@@ -480,7 +480,7 @@ Partial Public Class frmPRINT
         End If
         Me.pi인쇄정보.ShowRowHeaders = Me.ctm행번호.Checked
     End Sub
-    Private Sub qiz(ByVal sender As Object, ByVal e As EventArgs) Handles ctm컬러.Click
+    Private Sub ctm컬러_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm컬러.Click
         If Me.ctm컬러.Checked Then
             util.cfg("인쇄컬러", 0)
             Me.ctm컬러.Checked = False
@@ -495,10 +495,10 @@ Partial Public Class frmPRINT
 
     End Sub
     ''' <summary>
-    ''' This handler changes only the sheet held in Me.fpS. Every sheet is reset from ctm그리드 in qin
+    ''' This handler changes only the sheet held in Me.fpS. Every sheet is reset from ctm그리드 in F인쇄준비
     ''' anyway.
     ''' </summary>
-    Private Sub qja(ByVal sender As Object, ByVal e As EventArgs) Handles ctm그리드.Click
+    Private Sub ctm그리드_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm그리드.Click
         If Me.ctm그리드.Checked Then
             util.cfg("그리드", 1)
             Me.ctm그리드.Checked = False
@@ -511,27 +511,27 @@ Partial Public Class frmPRINT
     End Sub
     ''' <summary>
     ''' The four size items behave like a radio group: each handler checks its own item and clears
-    ''' the other three, so qin's If/ElseIf always sees at most one of them set.
+    ''' the other three, so F인쇄준비's If/ElseIf always sees at most one of them set.
     ''' </summary>
-    Private Sub qjb(ByVal sender As Object, ByVal e As EventArgs) Handles ctm아주작게.Click
+    Private Sub ctm아주작게_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm아주작게.Click
         Me.ctm아주작게.Checked = True
         Me.ctm작게.Checked = False
         ctm화면과같게.Checked = False
         ctm크게.Checked = False
     End Sub
-    Private Sub qjc(ByVal sender As Object, ByVal e As EventArgs) Handles ctm작게.Click
+    Private Sub ctm작게_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm작게.Click
         Me.ctm아주작게.Checked = False
         Me.ctm작게.Checked = True
         ctm화면과같게.Checked = False
         ctm크게.Checked = False
     End Sub
-    Private Sub qjd(ByVal sender As Object, ByVal e As EventArgs) Handles ctm화면과같게.Click
+    Private Sub ctm화면과같게_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm화면과같게.Click
         Me.ctm아주작게.Checked = False
         Me.ctm작게.Checked = False
         ctm화면과같게.Checked = True
         ctm크게.Checked = False
     End Sub
-    Private Sub qje(ByVal sender As Object, ByVal e As EventArgs) Handles ctm크게.Click
+    Private Sub ctm크게_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm크게.Click
         Me.ctm아주작게.Checked = False
         Me.ctm작게.Checked = False
         ctm화면과같게.Checked = False
@@ -539,9 +539,9 @@ Partial Public Class frmPRINT
 
     End Sub
     ''' <summary>
-    ''' Toggles auto-fit of columns and calls ev자동항목조정. qin passes the state to ListDoc as autoShrink.
+    ''' Toggles auto-fit of columns and calls ev자동항목조정. F인쇄준비 passes the state to ListDoc as autoShrink.
     ''' </summary>
-    Private Sub qjf(ByVal sender As Object, ByVal e As EventArgs) Handles ctm자동항목조정.Click
+    Private Sub ctm자동항목조정_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm자동항목조정.Click
         If Me.ctm자동항목조정.Checked Then
             Me.ctm자동항목조정.Checked = False
         Else
@@ -549,14 +549,14 @@ Partial Public Class frmPRINT
         End If
         Me.ev자동항목조정()
     End Sub
-    Private Sub qjg(ByVal sender As Object, ByVal e As EventArgs) Handles ctm폭동기.Click
+    Private Sub ctm폭동기_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm폭동기.Click
         If Me.ctm폭동기.Checked Then
             Me.ctm폭동기.Checked = False
         Else
             Me.ctm폭동기.Checked = True
         End If
     End Sub
-    Private Sub qjh(ByVal sender As Object, ByVal e As EventArgs) Handles ctm격줄.Click
+    Private Sub ctm격줄_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm격줄.Click
         If Me.ctm격줄.Checked Then
             util.cfg("격줄", 1)
             Me.ctm격줄.Checked = False
@@ -569,7 +569,7 @@ Partial Public Class frmPRINT
     ''' Turning this option off saves 0 and shows a message, but borders already drawn stay until
     ''' the spread is restyled. Turning it on saves 1 and draws the borders at once.
     ''' </summary>
-    Private Sub qji(ByVal sender As Object, ByVal e As EventArgs) Handles ctm강제선긋기.Click
+    Private Sub ctm강제선긋기_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm강제선긋기.Click
         If Me.ctm강제선긋기.Checked = True Then
             util.cfg("강제선긋기", 0)
 
@@ -602,12 +602,12 @@ Partial Public Class frmPRINT
 #Region "상대변수== 데이타 및 크기"
 
     ''' <summary>
-    ''' qhd is the upper bound (exclusive) of the columns qio re-shows. qic holds the font saved by
-    ''' qin. qid, qie and qif are the vertical, horizontal and bottom margins given to ListDoc and
+    ''' n필드수 is the upper bound (exclusive) of the columns F화면복원 re-shows. fnt화면폰트 holds the font saved by
+    ''' F인쇄준비. qid, n원본여백Left and n원본여백Right are the vertical, horizontal and bottom margins given to ListDoc and
     ''' frmPREVIEW.
     ''' </summary>
-    Dim qhd As Integer
-    Dim qic As System.Drawing.Font
+    Dim n필드수 As Integer
+    Dim fnt화면폰트 As System.Drawing.Font
 
 
 #End Region

@@ -475,7 +475,7 @@ L50:
             Case System.Windows.Forms.Keys.F2
                 If bt즉시인쇄.Enabled = True Then bt즉시인쇄_Click(sender, e)
             Case System.Windows.Forms.Keys.F3
-                If bt미리보기.Enabled = True Then qip(sender, e)
+                If bt미리보기.Enabled = True Then bt미리보기_Click(sender, e)
             Case System.Windows.Forms.Keys.Escape
                 Me.Close()
         End Select

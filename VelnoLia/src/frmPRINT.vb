@@ -215,7 +215,7 @@ Partial Public Class frmPRINT
     Dim pi인쇄정보 As New FarPoint.Win.Spread.PrintInfo
     Dim str환경폰트 As String
     Dim str도장 As String
-    Dim arr도장위치 As New ArrayList  'qin hands this list unchanged to ListDoc as al도장
+    Dim arr도장위치 As New ArrayList  'F인쇄준비 hands this list unchanged to ListDoc as al도장
     Dim key환경폭 As String
     Dim key환경줄 As String
     Dim key환경폰트 As String
