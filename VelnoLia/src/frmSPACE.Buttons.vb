@@ -2,9 +2,9 @@ Partial Public Class frmSPACE
   Inherits Form
 
   Private Sub qta(ByVal a As Object, ByVal b As EventArgs) Handles cb프린터모델.SelectedIndexChanged
-    ' qri is False by default, so changing the printer model shows the message only after qri has
+    ' is로드완료 is False by default, so changing the printer model shows the message only after is로드완료 has
     ' been set to True.
-    If Not qri Then Exit Sub
+    If Not is로드완료 Then Exit Sub
     MsgBox(Tx.m_vb_cFeXZg0INjuF)
   End Sub
 

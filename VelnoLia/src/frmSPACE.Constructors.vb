@@ -8,11 +8,11 @@ Partial Public Class frmSPACE
     End Sub
 
     ''' <summary>
-    ''' Print construction: the sheet becomes the source sheet (qqy) every print routine reads.
+    ''' Print construction: the sheet becomes the source sheet (FpSh) every print routine reads.
     ''' </summary>
     Public Sub New(ByVal FpS As FarPoint.Win.Spread.SheetView)
         InitializeComponent()
-        Me.qqy = FpS
+        Me.FpSh = FpS
     End Sub
 
     ''' <summary>
@@ -25,18 +25,18 @@ Partial Public Class frmSPACE
     End Sub
 
     ''' <summary>
-    ''' Test print of the delivery statement (qsr, case 0): the grids print as invisible layout
+    ''' Test print of the delivery statement (bt테스트인쇄_Click, case 0): the grids print as invisible layout
     ''' guides, as in F거래인쇄.
     ''' </summary>
-    Private Sub qrq()
+    Private Sub F거래테스트인쇄준비()
         F거래인쇄선감추기()
     End Sub
 
     ''' <summary>
-    ''' Test print of the accounting voucher (qsr, case 2): with is필터적용 the data stays and only
+    ''' Test print of the accounting voucher (bt테스트인쇄_Click, case 2): with is필터적용 the data stays and only
     ''' the cells turn transparent.
     ''' </summary>
-    Private Sub qrp(ByVal is필터적용 As Boolean)
+    Private Sub F회계테스트인쇄준비(ByVal is필터적용 As Boolean)
         F회계선감추기(is필터적용)
     End Sub
 End Class

@@ -14,7 +14,7 @@ Partial Public Class frmSPACE
     ''' F폰트저장 writes the joined font string under this configuration key, and F폰트읽기 reads it from
     ''' the same key.
     ''' </summary>
-    Dim qrk As String
+    Dim key폰트저장 As String
 
     ''' <summary>
     ''' Edits one slot chosen in cb폰트. The first Select seeds the dialog from the slot's primary
@@ -280,7 +280,7 @@ Partial Public Class frmSPACE
     ''' Click handler for bt기본폰트. The checkbox chooses between the all-slot path and the single-slot
     ''' path. Neither path writes the configuration; only F폰트저장 does that.
     ''' </summary>
-    Private Sub qss(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt기본폰트.Click
+    Private Sub bt기본폰트_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt기본폰트.Click
         If Me.ck공통폰트사용.Checked Then
             F공통폰트사용()
         Else
@@ -288,7 +288,7 @@ Partial Public Class frmSPACE
         End If
     End Sub
     ''' <summary>
-    ''' Builds one string by appending F폰트문자열생성 for slots 0 to 32 in order and stores it under qrk.
+    ''' Builds one string by appending F폰트문자열생성 for slots 0 to 32 in order and stores it under key폰트저장.
     ''' The order is the format, because F폰트읽기 fetches entry n with F폰트객체생성(n, ...), so inserting or
     ''' moving a line here shifts every later slot. Only each slot's primary target is saved, and
     ''' the twins are rebuilt from it on load.
@@ -335,12 +335,12 @@ Partial Public Class frmSPACE
         qs폰트 += F폰트문자열생성(qrd)
 
 
-        cfg(qrk, qs폰트)
+        cfg(key폰트저장, qs폰트)
 
     End Sub
     ''' <summary>
-    ''' Restores all slots from the string under qrk. If that string is blank, it checks the "Menus"
-    ''' entry. If that is also blank, the default qst is written under qrk and parsed like a saved
+    ''' Restores all slots from the string under key폰트저장. If that string is blank, it checks the "Menus"
+    ''' entry. If that is also blank, the default qst is written under key폰트저장 and parsed like a saved
     ''' string. Otherwise it calls F폰트_071201, sets only the qra cells and returns, so no other slot
     ''' is loaded on that path.
     ''' </summary>
@@ -349,7 +349,7 @@ Partial Public Class frmSPACE
         ' This fallback string is passed to cfgRead and written to the configuration when nothing
         ' is stored.
         Dim qst As String = "맑은 고딕,9,0,"
-        Dim qs폰트 As String = cfgRead(qrk, qst, "")
+        Dim qs폰트 As String = cfgRead(key폰트저장, qst, "")
 
         If qs폰트.Trim = "" Then
             Dim qs As String = cfgRead("Menus", "", "")
@@ -364,7 +364,7 @@ Partial Public Class frmSPACE
                 Fp세금_작성일S.Cells(2, 5, 2, 26).Font = qra
                 Exit Sub
             End If
-            cfg(qrk, qs폰트)
+            cfg(key폰트저장, qs폰트)
         End If
 
         ' Each twin line must use the same index as its primary, matching the pairs that F폰트변경 and

@@ -2,24 +2,24 @@ Partial Public Class frmSPACE
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Passed in pairs to fpUTIL.F폭줄디자인 by qrv: qqh with qqd for Fp거래_상호, qqi with qqf for Fp거래_품목,
+    ''' Passed in pairs to fpUTIL.F폭줄디자인 by F거래그리드설정: qqh with qqd for Fp거래_상호, qqi with qqf for Fp거래_품목,
     ''' and qqk with qqg for Fp거래_품목48.
     ''' </summary>
     Dim qqd, qqf, qqg, qqh, qqi, qqk As String
     ''' <summary>
-    ''' Filled by qrv with {row, column} Integer pairs that mark label cells: qqp for the 상호 grid,
-    ''' qqq for the 16-line 품목 grid and qqr for the 48-line 품목 grid.
+    ''' Filled by F거래그리드설정 with {row, column} Integer pairs that mark label cells: al거래_상호 for the 상호 grid,
+    ''' al거래_품목 for the 16-line 품목 grid and al거래_품목48 for the 48-line 품목 grid.
     ''' </summary>
-    Dim qqr As ArrayList
+    Dim al거래_품목48 As ArrayList
     ''' <summary>
-    ''' Cell types that qrv assigns to whole sheets or single cells of the 거래 grids.
+    ''' Cell types that F거래그리드설정 assigns to whole sheets or single cells of the 거래 grids.
     ''' </summary>
     Dim qre, qrf, qrg As FarPoint.Win.Spread.CellType.TextCellType
     ''' <summary>
-    ''' Is True only while qrv sets ck48라인 and styles the 상호 and 품목 grids, then is reset to False.
+    ''' Is True only while F거래그리드설정 sets ck48라인 and styles the 상호 and 품목 grids, then is reset to False.
     ''' Any code reading it can tell those changes come from this setup.
     ''' </summary>
-    Dim qrh As Boolean
+    Dim is그리드설정중 As Boolean
 
 
     ''' <summary>
@@ -27,37 +27,37 @@ Partial Public Class frmSPACE
     ''' positions. Every pair must fall inside its sheet's row and column counts, because Cells.Get
     ''' takes them directly.
     ''' </summary>
-    Private Sub qrt()
+    Private Sub F세금라벨셀표시()
 
         Dim i As Integer
         Dim row, col As Integer
 
-        For i = 0 To qpy.Count - 1
+        For i = 0 To al세금_책번호.Count - 1
             ' The item is indexed late-bound through Object. Any item that can be indexed with (0)
-            ' and (1) works, such as the Integer pairs qrv builds.
-            row = CType(qpy.Item(i), Object)(0)
-            col = CType(qpy.Item(i), Object)(1)
+            ' and (1) works, such as the Integer pairs F거래그리드설정 builds.
+            row = CType(al세금_책번호.Item(i), Object)(0)
+            col = CType(al세금_책번호.Item(i), Object)(1)
             Me.Fp세금_책번호S.Cells.Get(row, col).BackColor = Color.SeaShell
         Next
-        For i = 0 To qpz.Count - 1
-            row = CType(qpz.Item(i), Object)(0)
-            col = CType(qpz.Item(i), Object)(1)
+        For i = 0 To al세금_상호.Count - 1
+            row = CType(al세금_상호.Item(i), Object)(0)
+            col = CType(al세금_상호.Item(i), Object)(1)
             Me.Fp세금_상호S.Cells.Get(row, col).BackColor = Color.SeaShell
         Next
-        For i = 0 To qqa.Count - 1
-            row = CType(qqa.Item(i), Object)(0)
-            col = CType(qqa.Item(i), Object)(1)
+        For i = 0 To al세금_작성일.Count - 1
+            row = CType(al세금_작성일.Item(i), Object)(0)
+            col = CType(al세금_작성일.Item(i), Object)(1)
             Me.Fp세금_작성일S.Cells.Get(row, col).BackColor = Color.SeaShell
         Next
 
-        For i = 0 To qqb.Count - 1
-            row = CType(qqb.Item(i), Object)(0)
-            col = CType(qqb.Item(i), Object)(1)
+        For i = 0 To al세금_품목.Count - 1
+            row = CType(al세금_품목.Item(i), Object)(0)
+            col = CType(al세금_품목.Item(i), Object)(1)
             Me.Fp세금_품목S.Cells.Get(row, col).BackColor = Color.SeaShell
         Next
-        For i = 0 To qqc.Count - 1
-            row = CType(qqc.Item(i), Object)(0)
-            col = CType(qqc.Item(i), Object)(1)
+        For i = 0 To al세금_합계금액.Count - 1
+            row = CType(al세금_합계금액.Item(i), Object)(0)
+            col = CType(al세금_합계금액.Item(i), Object)(1)
             Me.Fp세금_합계금액S.Cells.Get(row, col).BackColor = Color.SeaShell
         Next
 
@@ -151,116 +151,116 @@ Partial Public Class frmSPACE
     ''' and alignment, applies per-cell overrides and line styling from the print settings, and
     ''' finally passes each spread to F스프레드콘트롤키무력화.
     ''' </summary>
-    Private Sub qrv()
+    Private Sub F거래그리드설정()
         Dim rid() As Integer
         Dim i As Integer
 
 
         ' 21 pairs covering rows 1 to 7, mostly in columns 3, 6 or 7, 10, 13 or 14, and 16.
-        qqp = New ArrayList
+        al거래_상호 = New ArrayList
 
         rid = New Integer() {1, 1}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
 
         rid = New Integer() {2, 3}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {2, 10}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {2, 16}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
 
         rid = New Integer() {3, 16}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
 
         rid = New Integer() {4, 3}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {4, 7}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {4, 10}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {4, 14}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {4, 16}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
 
         rid = New Integer() {5, 16}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
 
         rid = New Integer() {6, 3}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {6, 7}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {6, 10}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {6, 14}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {6, 15}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
 
         rid = New Integer() {7, 3}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {7, 6}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {7, 10}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {7, 13}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
         rid = New Integer() {7, 16}
-        qqp.Add(rid)
+        al거래_상호.Add(rid)
 
         ' Columns 1 and 3 to 6 for rows 1 to 15 give 15 × 5 = 75 pairs. Row 16 then adds four
         ' (columns 1, 3, 5, 6) and row 17 adds one, for 80 in all.
-        qqq = New ArrayList
+        al거래_품목 = New ArrayList
 
         For i = 1 To 15
             rid = New Integer() {i, 1}
-            qqq.Add(rid)
+            al거래_품목.Add(rid)
             rid = New Integer() {i, 3}
-            qqq.Add(rid)
+            al거래_품목.Add(rid)
             rid = New Integer() {i, 4}
-            qqq.Add(rid)
+            al거래_품목.Add(rid)
             rid = New Integer() {i, 5}
-            qqq.Add(rid)
+            al거래_품목.Add(rid)
             rid = New Integer() {i, 6}
-            qqq.Add(rid)
+            al거래_품목.Add(rid)
         Next
         rid = New Integer() {16, 1}
-        qqq.Add(rid)
+        al거래_품목.Add(rid)
         rid = New Integer() {16, 3}
-        qqq.Add(rid)
+        al거래_품목.Add(rid)
 
         rid = New Integer() {16, 5}
-        qqq.Add(rid)
+        al거래_품목.Add(rid)
         rid = New Integer() {16, 6}
-        qqq.Add(rid)
+        al거래_품목.Add(rid)
 
 
         rid = New Integer() {17, 1}
-        qqq.Add(rid)
+        al거래_품목.Add(rid)
 
         ' Same pattern for 48 rows: 48 × 5 = 240 pairs, plus row 49 with columns 1 and 3 to 5, for
         ' 244. Row 49 has no column 6 entry.
-        qqr = New ArrayList
+        al거래_품목48 = New ArrayList
         For i = 1 To 48
             rid = New Integer() {i, 1}
-            qqr.Add(rid)
+            al거래_품목48.Add(rid)
             rid = New Integer() {i, 3}
-            qqr.Add(rid)
+            al거래_품목48.Add(rid)
             rid = New Integer() {i, 4}
-            qqr.Add(rid)
+            al거래_품목48.Add(rid)
             rid = New Integer() {i, 5}
-            qqr.Add(rid)
+            al거래_품목48.Add(rid)
             rid = New Integer() {i, 6}
-            qqr.Add(rid)
+            al거래_품목48.Add(rid)
         Next
         rid = New Integer() {49, 1}
-        qqr.Add(rid)
+        al거래_품목48.Add(rid)
         rid = New Integer() {49, 3}
-        qqr.Add(rid)
+        al거래_품목48.Add(rid)
         rid = New Integer() {49, 4}
-        qqr.Add(rid)
+        al거래_품목48.Add(rid)
         rid = New Integer() {49, 5}
-        qqr.Add(rid)
+        al거래_품목48.Add(rid)
         'DataSection
         Me.Fp거래_상호.Sheets(0).DefaultStyle.CellType = qrg
         Me.Fp거래_상호.Sheets(0).DefaultStyle.HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
@@ -297,7 +297,7 @@ Partial Public Class frmSPACE
         Me.Fp거래_품목48.Sheets(0).Columns(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         Me.Fp거래_품목48.Sheets(0).Columns(3, 6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
         ' The row is taken from RowCount rather than fixed. With 50 rows, for example, this is row
-        ' 49, the same row the tail of qqr marks.
+        ' 49, the same row the tail of al거래_품목48 marks.
         Me.Fp거래_품목48.Sheets(0).Cells(Me.Fp거래_품목48S.RowCount - 1, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 
         If util.cfg숫자("보관용", "인쇄", "") >= 1 Then
@@ -308,15 +308,15 @@ Partial Public Class frmSPACE
         ' Only cell (2, 8) of the 상호 sheet gets qrf.
         Me.Fp거래_상호.Sheets(0).Cells(2, 8).CellType = qrf
         Me.Fp거래_상호.Sheets(0).Cells(2, 8).CellType = qrf
-        qrh = True
+        is그리드설정중 = True
         ' When the 폭줄 setting under 보관용 reads 1, the 상호 sheet is not styled here; ck48라인 is
         ' checked instead. Any other value styles it with qqh and qqd. Either way, this happens
-        ' while qrh is True.
+        ' while is그리드설정중 is True.
         If util.cfg숫자("보관용", "폭줄", "") = 1 Then Me.ck48라인.Checked = True Else fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), qqh, qqd)
         fpUTIL.F폭줄디자인(Me.Fp거래_품목.Sheets(0), qqi, qqf)
-        qrh = False
+        is그리드설정중 = False
 
-        ' The 48-line grid is styled only after qrh is back to False. Code reading the flag
+        ' The 48-line grid is styled only after is그리드설정중 is back to False. Code reading the flag
         ' therefore sees this call differently from the two above.
         fpUTIL.F폭줄디자인(Me.Fp거래_품목48.Sheets(0), qqk, qqg)
 

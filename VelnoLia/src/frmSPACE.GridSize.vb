@@ -11,7 +11,7 @@ Partial Public Class frmSPACE
     ''' width. For example, dragging column 3 to 40 sets column 2 to 40 and column 1 to 80. Only the
     ''' first entry of ColumnList is read.
     ''' </summary>
-    Private Sub qsg(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp세금_작성일.ColumnWidthChanged
+    Private Sub Fp세금_작성일_ColumnWidthChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp세금_작성일.ColumnWidthChanged
 
         Dim i, ncol, w As Integer
 
@@ -42,7 +42,7 @@ Partial Public Class frmSPACE
     ''' from 1 upward, even one past 4, pushes its height onto rows 1 to 4. For example, resizing
     ''' row 2 to 30 sets rows 1, 3 and 4 to 30.
     ''' </summary>
-    Private Sub qsh(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp세금_품목.RowHeightChanged
+    Private Sub Fp세금_품목_RowHeightChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp세금_품목.RowHeightChanged
 
         Dim i, nrow, h As Integer
 
@@ -58,10 +58,10 @@ Partial Public Class frmSPACE
 
     End Sub
     ''' <summary>
-    ''' Column 0 spreads to the other tax grids the same way as in qsg. Here columns 1 and 2 form
+    ''' Column 0 spreads to the other tax grids the same way as in Fp세금_작성일_ColumnWidthChanged. Here columns 1 and 2 form
     ''' the equal pair, with no doubled column.
     ''' </summary>
-    Private Sub qsi(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp세금_품목.ColumnWidthChanged
+    Private Sub Fp세금_품목_ColumnWidthChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp세금_품목.ColumnWidthChanged
 
         Dim i, ncol, w As Integer
 
@@ -89,16 +89,16 @@ Partial Public Class frmSPACE
     ''' Only row 2 of Fp세금_합계금액 reaches up하단조정, and other rows are ignored. CDec turns the Single
     ''' height into the Decimal that NumericUpDown.Value takes.
     ''' </summary>
-    Private Sub qsj(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp세금_합계금액.RowHeightChanged
+    Private Sub Fp세금_합계금액_RowHeightChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp세금_합계금액.RowHeightChanged
 
         Dim nrow As Integer
 
         nrow = CInt(b.RowList(0))
 
         If nrow = 2 Then
-            qrh = True
+            is그리드설정중 = True
             up하단조정.Value = Math.Max(up하단조정.Minimum, Math.Min(up하단조정.Maximum, CDec(Fp세금_합계금액.Sheets(0).Rows(2).Height)))
-            qrh = False
+            is그리드설정중 = False
             Return
         End If
 
@@ -107,7 +107,7 @@ Partial Public Class frmSPACE
     ''' Columns 2 to 5 are kept equal. For example, resizing column 4 to 25 sets columns 2, 3 and 5
     ''' to 25. Column 0 spreads to the four other tax grids and is also written into up왼쪽여백.
     ''' </summary>
-    Private Sub qsk(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp세금_합계금액.ColumnWidthChanged
+    Private Sub Fp세금_합계금액_ColumnWidthChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp세금_합계금액.ColumnWidthChanged
 
         Dim i, ncol, w As Integer
 
@@ -133,9 +133,9 @@ Partial Public Class frmSPACE
         ' This check runs after the spreading step, so the other grids already hold the new width
         ' when up왼쪽여백 is updated.
         If ncol = 0 Then
-            qrh = True
+            is그리드설정중 = True
             up왼쪽여백.Value = Math.Max(up왼쪽여백.Minimum, Math.Min(up왼쪽여백.Maximum, CDec(Fp세금_합계금액.Sheets(0).Columns(0).Width)))
-            qrh = False
+            is그리드설정중 = False
             Return
         End If
 
@@ -144,7 +144,7 @@ Partial Public Class frmSPACE
     ''' Rows 2 to 5 of Fp거래_상호 are kept at one height, just as in the tax grids. Row 0 works as the
     ''' top margin and is mirrored into up윗여백.
     ''' </summary>
-    Private Sub qsl(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp거래_상호.RowHeightChanged
+    Private Sub Fp거래_상호_RowHeightChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp거래_상호.RowHeightChanged
 
         Dim i, nrow, h As Integer
 
@@ -160,7 +160,7 @@ Partial Public Class frmSPACE
         End If
 
         If nrow = 0 Then
-            qrh = True
+            is그리드설정중 = True
             ' NumericUpDown throws when a value falls outside Minimum..Maximum. The catch then
             ' pins the control to Maximum and shrinks row 0 back to that height, so the two still
             ' agree. For example, with Maximum 50 and row 0 dragged to 70, both end at 50. The
@@ -171,7 +171,7 @@ Partial Public Class frmSPACE
                 up윗여백.Value = up윗여백.Maximum
                 Fp거래_상호.Sheets(0).Rows(0).Height = CSng(up윗여백.Maximum)
             End Try
-            qrh = False
+            is그리드설정중 = False
         End If
 
     End Sub
@@ -179,7 +179,7 @@ Partial Public Class frmSPACE
     ''' Column 0 width is shared by the three transaction grids and mirrored into up왼쪽여백. Resizing
     ''' any other column has no effect.
     ''' </summary>
-    Private Sub qsm(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp거래_상호.ColumnWidthChanged
+    Private Sub Fp거래_상호_ColumnWidthChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp거래_상호.ColumnWidthChanged
 
         Dim ncol, w As Integer
 
@@ -192,7 +192,7 @@ Partial Public Class frmSPACE
         End If
 
         If ncol = 0 Then
-            qrh = True
+            is그리드설정중 = True
             Try
                 up왼쪽여백.Value = CDec(Fp거래_상호.Sheets(0).Columns(0).Width)
             Catch ex As Exception
@@ -201,7 +201,7 @@ Partial Public Class frmSPACE
                 Fp거래_품목.Sheets(0).Columns(0).Width = CSng(up왼쪽여백.Maximum)
                 Fp거래_품목48.Sheets(0).Columns(0).Width = CSng(up왼쪽여백.Maximum)
             End Try
-            qrh = False
+            is그리드설정중 = False
             Return
         End If
 
@@ -209,24 +209,24 @@ Partial Public Class frmSPACE
     ''' <summary>
     ''' Only row 18 of Fp거래_품목 feeds up하단조정.
     ''' </summary>
-    Private Sub qsn(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp거래_품목.RowHeightChanged
+    Private Sub Fp거래_품목_RowHeightChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp거래_품목.RowHeightChanged
 
         Dim nrow As Integer
 
         nrow = CInt(b.RowList(0))
 
         If nrow = 18 Then
-            qrh = True
+            is그리드설정중 = True
             up하단조정.Value = Math.Max(up하단조정.Minimum, Math.Min(up하단조정.Maximum, CDec(Fp거래_품목.Sheets(0).Rows(18).Height)))
-            qrh = False
+            is그리드설정중 = False
             Return
         End If
 
     End Sub
     ''' <summary>
-    ''' Column 0 is copied to Fp거래_상호 and Fp거래_품목48, but unlike qsm this does not update up왼쪽여백.
+    ''' Column 0 is copied to Fp거래_상호 and Fp거래_품목48, but unlike Fp거래_상호_ColumnWidthChanged this does not update up왼쪽여백.
     ''' </summary>
-    Private Sub qso(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp거래_품목.ColumnWidthChanged
+    Private Sub Fp거래_품목_ColumnWidthChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp거래_품목.ColumnWidthChanged
 
         Dim ncol, w As Integer
 
@@ -239,7 +239,7 @@ Partial Public Class frmSPACE
         End If
 
     End Sub
-    Private Sub qsp(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp거래_품목48.RowHeightChanged
+    Private Sub Fp거래_품목48_RowHeightChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp거래_품목48.RowHeightChanged
 
         Dim nrow As Integer
 
@@ -247,9 +247,9 @@ Partial Public Class frmSPACE
 
     End Sub
     ''' <summary>
-    ''' This mirrors qso, starting from the 48-line item grid.
+    ''' This mirrors Fp거래_품목_ColumnWidthChanged, starting from the 48-line item grid.
     ''' </summary>
-    Private Sub qsq(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp거래_품목48.ColumnWidthChanged
+    Private Sub Fp거래_품목48_ColumnWidthChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp거래_품목48.ColumnWidthChanged
 
         Dim ncol, w As Integer
 
@@ -265,10 +265,10 @@ Partial Public Class frmSPACE
     ''' <summary>
     ''' Each case prepares its grids, sets config to pages 1 to 99999 with TotalPage 1, and fills a
     ''' printer object. That object gets is테스트 True, the grid references, the matching lists and the
-    ''' three margins. It then opens frmPREVIEW. ShowDialog is modal, so the trailing qrs, qrt or
+    ''' three margins. It then opens frmPREVIEW. ShowDialog is modal, so the trailing F거래테스트샘플표시, F세금라벨셀표시 or
     ''' qru runs only after the preview is closed.
     ''' </summary>
-    Private Sub qsr(ByVal a As Object, ByVal b As EventArgs) Handles bt테스트인쇄.Click
+    Private Sub bt테스트인쇄_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt테스트인쇄.Click
         Select Case TabControl1.SelectedIndex
             Case 0
                 With Fp거래_상호.Sheets(0)
@@ -316,98 +316,98 @@ Partial Public Class frmSPACE
                     .ShowBorder = False
                 End With
 
-                ' qrq is called after the grids are cleared and before the page range and printer
+                ' F거래테스트인쇄준비 is called after the grids are cleared and before the page range and printer
                 ' object are set up.
-                qrq()
+                F거래테스트인쇄준비()
                 config.PageStart = 1
                 config.PageEnd = 99999
                 config.TotalPage = 1
                 Dim ld1 As New ListSpaceGPR
                 ld1.is테스트 = True
-                ld1.FpS = qqy
+                ld1.FpS = FpSh
                 ld1.Fp거래_상호 = Fp거래_상호
-                ld1.al거래_상호 = qqp
+                ld1.al거래_상호 = al거래_상호
                 ld1.라인48 = ck48라인.Checked
                 ' The item grid and its list always come from the same pair, so the grid layout
                 ' and its data stay matched.
                 If ck48라인.Checked Then
                     ld1.Fp거래_품목 = Fp거래_품목48
-                    ld1.al거래_품목 = qqr
+                    ld1.al거래_품목 = al거래_품목48
                 Else
                     ld1.Fp거래_품목 = Fp거래_품목
-                    ld1.al거래_품목 = qqq
+                    ld1.al거래_품목 = al거래_품목
                 End If
-                ld1.nOutMargV = qqv
-                ld1.nOutMargH = qqw
-                ld1.nOutMargB = qqx
+                ld1.nOutMargV = nOutMargV
+                ld1.nOutMargH = nOutMargH
+                ld1.nOutMargB = nOutMargB
                 Dim Fpv1 As New frmPREVIEW
                 Fpv1.PD = ld1
                 Fpv1.isLandScape = False
                 Fpv1.autoCenter = False
-                Fpv1.nOutMargV = qqv
-                Fpv1.nOutMargH = qqw
-                Fpv1.nOutMargB = qqx
+                Fpv1.nOutMargV = nOutMargV
+                Fpv1.nOutMargH = nOutMargH
+                Fpv1.nOutMargB = nOutMargB
                 Fpv1.ShowDialog()
                 Fpv1.Dispose()
 
-                qrs()
-            ' This case calls qro and then qrr before printing. It is the only case that forwards
+                F거래테스트샘플표시()
+            ' This case calls F세금테스트인쇄준비 and then F세금테스트샘플표시 before printing. It is the only case that forwards
             ' is매입.
             Case 1
-                qro()
-                qrr()
+                F세금테스트인쇄준비()
+                F세금테스트샘플표시()
                 config.PageStart = 1
                 config.PageEnd = 99999
                 config.TotalPage = 1
                 Dim ld4 As New ListSpaceSPR
                 ld4.is테스트 = True
-                ld4.FpS = qqy
+                ld4.FpS = FpSh
                 ld4.Fp세금_책번호 = Fp세금_책번호
                 ld4.Fp세금_상호 = Fp세금_상호
                 ld4.Fp세금_작성일 = Fp세금_작성일
                 ld4.Fp세금_품목 = Fp세금_품목
                 ld4.Fp세금_합계금액 = Fp세금_합계금액
-                ld4.al세금_책번호 = qpy
-                ld4.al세금_상호 = qpz
-                ld4.al세금_작성일 = qqa
-                ld4.al세금_품목 = qqb
-                ld4.al세금_합계금액 = qqc
-                ld4.nOutMargV = qqv
-                ld4.nOutMargH = qqw
-                ld4.nOutMargB = qqx
+                ld4.al세금_책번호 = al세금_책번호
+                ld4.al세금_상호 = al세금_상호
+                ld4.al세금_작성일 = al세금_작성일
+                ld4.al세금_품목 = al세금_품목
+                ld4.al세금_합계금액 = al세금_합계금액
+                ld4.nOutMargV = nOutMargV
+                ld4.nOutMargH = nOutMargH
+                ld4.nOutMargB = nOutMargB
                 ld4.is매입 = is매입
                 Dim Fpv5 As New frmPREVIEW
                 Fpv5.PD = ld4
                 Fpv5.isLandScape = False
                 Fpv5.autoCenter = False
-                Fpv5.nOutMargV = qqv
-                Fpv5.nOutMargH = qqw
-                Fpv5.nOutMargB = qqx
+                Fpv5.nOutMargV = nOutMargV
+                Fpv5.nOutMargH = nOutMargH
+                Fpv5.nOutMargB = nOutMargB
                 Fpv5.ShowDialog()
                 Fpv5.Dispose()
 
-                qrt()
-            ' qrp is called with True. This case prints only Fp회계전표 with qqs.
+                F세금라벨셀표시()
+            ' F회계테스트인쇄준비 is called with True. This case prints only Fp회계전표 with al회계전표.
             Case 2
-                qrp(True)
+                F회계테스트인쇄준비(True)
                 config.PageStart = 1
                 config.PageEnd = 99999
                 config.TotalPage = 1
                 Dim ld7 As New ListSpace회계
                 ld7.is테스트 = True
-                ld7.FpS = qqy
+                ld7.FpS = FpSh
                 ld7.Fp회계전표 = Fp회계전표
-                ld7.al회계전표 = qqs
-                ld7.nOutMargV = qqv
-                ld7.nOutMargH = qqw
-                ld7.nOutMargB = qqx
+                ld7.al회계전표 = al회계전표
+                ld7.nOutMargV = nOutMargV
+                ld7.nOutMargH = nOutMargH
+                ld7.nOutMargB = nOutMargB
                 Dim Fpv7 As New frmPREVIEW
                 Fpv7.PD = ld7
                 Fpv7.isLandScape = False
                 Fpv7.autoCenter = False
-                Fpv7.nOutMargV = qqv
-                Fpv7.nOutMargH = qqw
-                Fpv7.nOutMargB = qqx
+                Fpv7.nOutMargV = nOutMargV
+                Fpv7.nOutMargH = nOutMargH
+                Fpv7.nOutMargB = nOutMargB
                 Fpv7.ShowDialog()
                 Fpv7.Dispose()
 

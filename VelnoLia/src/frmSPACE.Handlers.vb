@@ -80,12 +80,12 @@ Partial Public Class frmSPACE
     ''' Switches between the 48-line item grid and the normal one. Only the selected grid stays
     ''' enabled, and the Fp거래_상호 sheet is redesigned with the matching pair of fields.
     ''' </summary>
-    Private Sub qst(ByVal a As Object, ByVal b As System.EventArgs) Handles ck48라인.CheckedChanged
+    Private Sub ck48라인_CheckedChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles ck48라인.CheckedChanged
         Me.Fp거래_품목48.Enabled = Me.ck48라인.Checked
         Me.Fp거래_품목.Enabled = Not Me.ck48라인.Checked
-        ' Without the guard, the redesign and the box refresh below would fire qsu and write box
+        ' Without the guard, the redesign and the box refresh below would fire up여백_ValueChanged and write box
         ' values back into the sheets.
-        qrh = True
+        is그리드설정중 = True
         If Me.ck48라인.Checked Then
             Call fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), qqj, qqe)
         Else
@@ -102,19 +102,19 @@ Partial Public Class frmSPACE
             Me.lb양식종류.Text = "거래처 양식"
             Me.lb양식종류.ForeColor = Color.Blue
         End If
-        qrh = False
+        is그리드설정중 = False
     End Sub
 
     ''' <summary>
     ''' Pushes all three box values into the sheets of the current tab, whichever box changed, so
     ''' the sheets always match the boxes as a whole.
     ''' </summary>
-    Private Sub qsu(ByVal a As Object, ByVal b As System.EventArgs) Handles up윗여백.ValueChanged, up하단조정.ValueChanged, up왼쪽여백.ValueChanged
-        If qrh = True Then Exit Sub
+    Private Sub up여백_ValueChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles up윗여백.ValueChanged, up하단조정.ValueChanged, up왼쪽여백.ValueChanged
+        If is그리드설정중 = True Then Exit Sub
         Select Case Me.TabControl1.SelectedIndex
             Case 0
                 Me.Fp거래_상호_S.Columns(0).Width = Me.up왼쪽여백.Value
-                ' The left margin goes to column 0 of whichever item grid qst left enabled.
+                ' The left margin goes to column 0 of whichever item grid ck48라인_CheckedChanged left enabled.
                 If Me.ck48라인.Checked = True Then
                     Me.Fp거래_품목48S.Columns(0).Width = Me.up왼쪽여백.Value
                 Else
@@ -138,7 +138,7 @@ Partial Public Class frmSPACE
                 Me.FpS회계전표.Columns(0).Width = Me.up왼쪽여백.Value
                 Me.FpS회계전표.Rows(0).Height = Me.up윗여백.Value
                 ' The voucher's bottom row depends on config.cfgJPR_EA: 0 uses row 24 and any
-                ' other value uses row 16. qsv and qsx use the same rule.
+                ' other value uses row 16. TabControl1_SelectedIndexChanged and Fp회계전표_RowHeightChanged use the same rule.
                 If config.cfgJPR_EA = 0 Then
                     Me.FpS회계전표.Rows(24).Height = Me.up하단조정.Value
                 Else
@@ -148,11 +148,11 @@ Partial Public Class frmSPACE
     End Sub
 
     ''' <summary>
-    ''' Loads the boxes from the sheets of the newly selected tab, with qrh set so these writes do
-    ''' not flow back through qsu.
+    ''' Loads the boxes from the sheets of the newly selected tab, with is그리드설정중 set so these writes do
+    ''' not flow back through up여백_ValueChanged.
     ''' </summary>
-    Private Sub qsv(ByVal a As Object, ByVal b As System.EventArgs) Handles TabControl1.SelectedIndexChanged
-        qrh = True
+    Private Sub TabControl1_SelectedIndexChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        is그리드설정중 = True
         Select Case Me.TabControl1.SelectedIndex
             Case 0
                 ' The maximum is set before Value because a NumericUpDown throws when Value falls
@@ -202,38 +202,38 @@ Partial Public Class frmSPACE
                 Me.lb양식종류.ForeColor = Color.Green
                 Me.ck48라인.Enabled = False
         End Select
-        qrh = False
+        is그리드설정중 = False
     End Sub
 
     ''' <summary>
     ''' Keeps the left margin box in step when the user drags column 0 of the voucher grid. Other
     ''' columns are ignored.
     ''' </summary>
-    Private Sub qsw(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp회계전표.ColumnWidthChanged
+    Private Sub Fp회계전표_ColumnWidthChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp회계전표.ColumnWidthChanged
         ' Only the first entry of the changed column list is checked.
         Dim ab As Integer = b.ColumnList(0).xxx()
         If ab = 0 Then '왼쪽 여백
-            qrh = True
+            is그리드설정중 = True
             up왼쪽여백.Value = Math.Max(up왼쪽여백.Minimum, Math.Min(up왼쪽여백.Maximum, CDec(Fp회계전표.Sheets(0).Columns(0).Width)))
-            qrh = False
+            is그리드설정중 = False
         End If
     End Sub
 
     ''' <summary>
     ''' Keeps the top margin and bottom spacing boxes in step when the user resizes rows of the
-    ''' voucher grid. A too-tall top row is clamped the same way as in qsv.
+    ''' voucher grid. A too-tall top row is clamped the same way as in TabControl1_SelectedIndexChanged.
     ''' </summary>
-    Private Sub qsx(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp회계전표.RowHeightChanged
+    Private Sub Fp회계전표_RowHeightChanged(ByVal a As Object, ByVal b As FarPoint.Win.Spread.RowHeightChangedEventArgs) Handles Fp회계전표.RowHeightChanged
         Dim ab As Integer = b.RowList(0).xxx()
         If ab = 0 Then '윗여백
-            qrh = True
+            is그리드설정중 = True
             Try
                 up윗여백.Value = Fp회계전표.Sheets(0).Rows(0).Height
             Catch ce As Exception
                 up윗여백.Value = up윗여백.Maximum
                 Fp회계전표.Sheets(0).Rows(0).Height = up윗여백.Maximum
             End Try
-            qrh = False
+            is그리드설정중 = False
         End If
         Dim abB As Integer
         If config.cfgJPR_EA = 0 Then
@@ -244,9 +244,9 @@ Partial Public Class frmSPACE
         ' For example, with config.cfgJPR_EA set to 1, dragging row 16 updates up하단조정, while
         ' dragging row 24 does nothing.
         If ab = abB Then '하단조정
-            qrh = True
+            is그리드설정중 = True
             up하단조정.Value = Math.Max(up하단조정.Minimum, Math.Min(up하단조정.Maximum, CDec(Fp회계전표.Sheets(0).Rows(abB).Height)))
-            qrh = False
+            is그리드설정중 = False
         End If
     End Sub
 
@@ -254,7 +254,7 @@ Partial Public Class frmSPACE
     ''' Closes the form on Escape and marks the key handled so it is not passed on. Other keys are
     ''' left alone.
     ''' </summary>
-    Private Sub qsy(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmSPACE_KeyDown(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             Case Keys.Escape
                 b.Handled = True

@@ -8,39 +8,39 @@ Partial Public Class frmSPACE
     ''' Result of the most recent PaperInput check, overwritten by each print routine before the
     ''' document is built.
     ''' </summary>
-    Private qpd As Boolean
+    Private is정품용지 As Boolean
     ''' <summary>
-    ''' qpy, qpz, qqa, qqb and qqc are handed to the tax-invoice document as the layout lists for
+    ''' al세금_책번호, al세금_상호, al세금_작성일, al세금_품목 and al세금_합계금액 are handed to the tax-invoice document as the layout lists for
     ''' book number, company, date, items and total, in that order.
     ''' </summary>
-    Private qpy As ArrayList
-    Private qpz As ArrayList
-    Private qqa As ArrayList
-    Private qqb As ArrayList
-    Private qqc As ArrayList
+    Private al세금_책번호 As ArrayList
+    Private al세금_상호 As ArrayList
+    Private al세금_작성일 As ArrayList
+    Private al세금_품목 As ArrayList
+    Private al세금_합계금액 As ArrayList
     ''' <summary>
-    ''' qqp and qqq go to the delivery-statement document for its company and item grids, and qqs
+    ''' al거래_상호 and al거래_품목 go to the delivery-statement document for its company and item grids, and al회계전표
     ''' goes to the voucher document.
     ''' </summary>
-    Private qqp As ArrayList
-    Private qqq As ArrayList
-    Private qqs As ArrayList
+    Private al거래_상호 As ArrayList
+    Private al거래_품목 As ArrayList
+    Private al회계전표 As ArrayList
     ''' <summary>
-    ''' qqv, qqw and qqx are the vertical, horizontal and bottom output margins, given to both the
+    ''' nOutMargV, nOutMargH and nOutMargB are the vertical, horizontal and bottom output margins, given to both the
     ''' print document and the preview form.
     ''' </summary>
-    Private qqv As Integer
-    Private qqw As Integer
-    Private qqx As Integer
+    Private nOutMargV As Integer
+    Private nOutMargH As Integer
+    Private nOutMargB As Integer
     ''' <summary>
     ''' Source sheet for every print routine: its RowCount becomes config.TotalPage and the sheet
     ''' itself is passed as FpS.
     ''' </summary>
-    Private qqy As FarPoint.Win.Spread.SheetView
+    Private FpSh As FarPoint.Win.Spread.SheetView
     ''' <summary>
     ''' Set to True only as the last step of the load handler, after all setup routines have run.
     ''' </summary>
-    Private qri As Boolean
+    Private is로드완료 As Boolean
 
 #Region " 폼로드 및 컨트롤 초기화 "
 
@@ -97,7 +97,7 @@ Partial Public Class frmSPACE
         ' The tab is chosen only after every grid is prepared, so switching tabs never shows a
         ' grid that has not been set up.
         If ROOTSEL >= 1 Then TabControl1.SelectedIndex = ROOTSEL
-        qri = True
+        is로드완료 = True
     End Sub
 
 #End Region
@@ -112,31 +112,31 @@ Partial Public Class frmSPACE
 
         Me.F거래인쇄선감추기()
 
-        ' The range 1 to 99999 covers every page, and TotalPage is reset from qqy on every call.
+        ' The range 1 to 99999 covers every page, and TotalPage is reset from FpSh on every call.
         config.PageStart = 1
         config.PageEnd = 99999
 
-        config.TotalPage = Me.qqy.RowCount
+        config.TotalPage = Me.FpSh.RowCount
 
         '용지가 어떤 정식용지 인지 확인
         Dim pi As New PaperInput
         ' The result is passed to the document as is정품용지; unlike the tax and voucher routines, no
         ' warning text is built here.
-        qpd = pi.F용지카운트(config.TotalPage, False)
+        is정품용지 = pi.F용지카운트(config.TotalPage, False)
 
         Dim pd As New ListSpaceGPR
 
         pd.f = Me.f
-        pd.FpS = Me.qqy
-        pd.is정품용지 = qpd
+        pd.FpS = Me.FpSh
+        pd.is정품용지 = is정품용지
         pd.p거래표광고문구 = Me.p거래표광고문구
         pd.Fp거래_상호 = Me.Fp거래_상호
-        pd.al거래_상호 = qqp
-        pd.al거래_품목 = qqq
+        pd.al거래_상호 = al거래_상호
+        pd.al거래_품목 = al거래_품목
 
-        pd.nOutMargV = Me.qqv
-        pd.nOutMargH = Me.qqw
-        pd.nOutMargB = Me.qqx
+        pd.nOutMargV = Me.nOutMargV
+        pd.nOutMargH = Me.nOutMargH
+        pd.nOutMargB = Me.nOutMargB
         pd.p지점이동공급자 = Me.p지점이동공급자
         pd.pb확인 = pb확인.Image
         pd.is확인인쇄 = Me.is확인인쇄
@@ -171,9 +171,9 @@ Partial Public Class frmSPACE
             vp.is중간범위인쇄 = True
             vp.isLandScape = False
             vp.autoCenter = False
-            vp.nOutMargV = qqv
-            vp.nOutMargH = qqw
-            vp.nOutMargB = qqx
+            vp.nOutMargV = nOutMargV
+            vp.nOutMargH = nOutMargH
+            vp.nOutMargB = nOutMargB
             vp.ShowDialog() : vp.Dispose() : Exit Sub
         End If
 
@@ -276,14 +276,14 @@ Partial Public Class frmSPACE
         config.PageStart = 1
         config.PageEnd = 99999
 
-        config.TotalPage = Me.qqy.RowCount
+        config.TotalPage = Me.FpSh.RowCount
 
         '용지가 어떤 정식용지 인지 확인
         Dim pi As New PaperInput
         ' When the paper check fails, p carries a warning that the document receives as c광고문구;
         ' with the correct paper p stays empty unless the supplier replacement below applies.
-        qpd = pi.F용지카운트(config.TotalPage, False)
-        If qpd = False Then
+        is정품용지 = pi.F용지카운트(config.TotalPage, False)
+        If is정품용지 = False Then
             p = "세금계산서 출력용지가 정식용지와 일치하지 않습니다...(용지확인요망!!)"
         Else
             ' The replacement text is used only when both conditions hold: the supplier lookup
@@ -295,21 +295,21 @@ Partial Public Class frmSPACE
         Dim pd As New ListSpaceSPR
 
         pd.f = Me.f
-        pd.FpS = Me.qqy
+        pd.FpS = Me.FpSh
         pd.c광고문구 = p
         pd.Fp세금_책번호 = Me.Fp세금_책번호
         pd.Fp세금_상호 = Me.Fp세금_상호
         pd.Fp세금_작성일 = Me.Fp세금_작성일
         pd.Fp세금_품목 = Me.Fp세금_품목
         pd.Fp세금_합계금액 = Me.Fp세금_합계금액
-        pd.al세금_책번호 = qpy
-        pd.al세금_상호 = qpz
-        pd.al세금_작성일 = qqa
-        pd.al세금_품목 = qqb
-        pd.al세금_합계금액 = qqc
-        pd.nOutMargV = Me.qqv            '인쇄여백정보
-        pd.nOutMargH = Me.qqw
-        pd.nOutMargB = Me.qqx
+        pd.al세금_책번호 = al세금_책번호
+        pd.al세금_상호 = al세금_상호
+        pd.al세금_작성일 = al세금_작성일
+        pd.al세금_품목 = al세금_품목
+        pd.al세금_합계금액 = al세금_합계금액
+        pd.nOutMargV = Me.nOutMargV            '인쇄여백정보
+        pd.nOutMargH = Me.nOutMargH
+        pd.nOutMargB = Me.nOutMargB
         pd.is매입 = Me.is매입
         pd.is개별환경적용 = Me.is개별환경적용
         pd.is미리보기 = Me.is미리보기
@@ -332,9 +332,9 @@ Partial Public Class frmSPACE
             vp.is중간범위인쇄 = True
 
             vp.autoCenter = False
-            vp.nOutMargV = qqv
-            vp.nOutMargH = qqw
-            vp.nOutMargB = qqx
+            vp.nOutMargV = nOutMargV
+            vp.nOutMargH = nOutMargH
+            vp.nOutMargB = nOutMargB
             vp.ShowDialog()
             vp.Dispose()
             Exit Sub
@@ -453,29 +453,29 @@ Partial Public Class frmSPACE
         config.PageStart = 1
         config.PageEnd = 99999
 
-        config.TotalPage = Me.qqy.RowCount
+        config.TotalPage = Me.FpSh.RowCount
 
         '용지가 어떤 정식용지 인지 확인
         Dim pi As New PaperInput
         ' Only a failed check sets text; otherwise c광고문구 is passed empty.
-        qpd = pi.F용지카운트(config.TotalPage, False)
-        If qpd = False Then
+        is정품용지 = pi.F용지카운트(config.TotalPage, False)
+        If is정품용지 = False Then
             p = "회계전표 출력용지가 정식용지와 일치하지 않습니다...(용지확인요망!!)"
         End If
 
         Dim pd As New ListSpace회계
         pd.f = Me.f
-        pd.FpS = Me.qqy
+        pd.FpS = Me.FpSh
         pd.n시작위치 = Me.n시작위치
         ' The start position and the final-page-total flag are forwarded unchanged to the voucher
         ' document.
         pd.ck끝페이지총계 = Me.ck끝페이지총계
         pd.c광고문구 = p
         pd.Fp회계전표 = Me.Fp회계전표
-        pd.al회계전표 = qqs
-        pd.nOutMargV = Me.qqv            '인쇄여백정보
-        pd.nOutMargH = Me.qqw
-        pd.nOutMargB = Me.qqx
+        pd.al회계전표 = al회계전표
+        pd.nOutMargV = Me.nOutMargV            '인쇄여백정보
+        pd.nOutMargH = Me.nOutMargH
+        pd.nOutMargB = Me.nOutMargB
 
         s = util.cfgRead("회계전표_적용프린터", "CFG设置", "").TrimEnd()
 
@@ -488,9 +488,9 @@ Partial Public Class frmSPACE
             vp.PD = pd
             vp.isLandScape = False
             vp.autoCenter = False
-            vp.nOutMargV = qqv
-            vp.nOutMargH = qqw
-            vp.nOutMargB = qqx
+            vp.nOutMargV = nOutMargV
+            vp.nOutMargH = nOutMargH
+            vp.nOutMargB = nOutMargB
             vp.ShowDialog() : vp.Dispose() : Exit Sub
         End If
         Me.PrtDlg.Document = pd

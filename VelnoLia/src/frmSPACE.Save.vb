@@ -78,50 +78,50 @@ Partial Public Class frmSPACE
         qrg.WordWrap = True
         qrg.Multiline = True
 
-        qpy = New ArrayList
-        qpz = New ArrayList
-        qqa = New ArrayList
-        qqb = New ArrayList
-        qqc = New ArrayList
+        al세금_책번호 = New ArrayList
+        al세금_상호 = New ArrayList
+        al세금_작성일 = New ArrayList
+        al세금_품목 = New ArrayList
+        al세금_합계금액 = New ArrayList
 
 
         '-------------------------------------------------
         '거래_상호
         '-------------------------------------------------
-        qpy.Add(New Integer() {1, 3})
-        ' qpy ends with nine pairs: {1,3} and {1,6}, then {2,3} through {2,9}.
-        qpy.Add(New Integer() {1, 6})
+        al세금_책번호.Add(New Integer() {1, 3})
+        ' al세금_책번호 ends with nine pairs: {1,3} and {1,6}, then {2,3} through {2,9}.
+        al세금_책번호.Add(New Integer() {1, 6})
         For I = 3 To 9
-            qpy.Add(New Integer() {2, I})
+            al세금_책번호.Add(New Integer() {2, I})
         Next
 
-        qpz.Add(New Integer() {1, 3})
-        qpz.Add(New Integer() {2, 3})
-        qpz.Add(New Integer() {2, 7})
-        qpz.Add(New Integer() {3, 3})
-        qpz.Add(New Integer() {4, 3})
-        qpz.Add(New Integer() {4, 5})
-        qpz.Add(New Integer() {1, 10})
-        qpz.Add(New Integer() {2, 10})
-        qpz.Add(New Integer() {2, 14})
-        qpz.Add(New Integer() {3, 10})
-        qpz.Add(New Integer() {4, 10})
-        qpz.Add(New Integer() {4, 12})
+        al세금_상호.Add(New Integer() {1, 3})
+        al세금_상호.Add(New Integer() {2, 3})
+        al세금_상호.Add(New Integer() {2, 7})
+        al세금_상호.Add(New Integer() {3, 3})
+        al세금_상호.Add(New Integer() {4, 3})
+        al세금_상호.Add(New Integer() {4, 5})
+        al세금_상호.Add(New Integer() {1, 10})
+        al세금_상호.Add(New Integer() {2, 10})
+        al세금_상호.Add(New Integer() {2, 14})
+        al세금_상호.Add(New Integer() {3, 10})
+        al세금_상호.Add(New Integer() {4, 10})
+        al세금_상호.Add(New Integer() {4, 12})
 
-        ' qqa ends with 26 pairs: {2,1} through {2,15}, then {2,17} through {2,26}, then {1,27}.
+        ' al세금_작성일 ends with 26 pairs: {2,1} through {2,15}, then {2,17} through {2,26}, then {1,27}.
         ' Second value 16 is skipped in row 2.
-        qqa.Add(New Integer() {2, 1})
-        qqa.Add(New Integer() {2, 2})
-        qqa.Add(New Integer() {2, 3})
+        al세금_작성일.Add(New Integer() {2, 1})
+        al세금_작성일.Add(New Integer() {2, 2})
+        al세금_작성일.Add(New Integer() {2, 3})
         For I = 4 To 15
-            qqa.Add(New Integer() {2, I})
+            al세금_작성일.Add(New Integer() {2, I})
         Next
 
         For I = 17 To 26
-            qqa.Add(New Integer() {2, I})
+            al세금_작성일.Add(New Integer() {2, I})
         Next
 
-        qqa.Add(New Integer() {1, 27})
+        al세금_작성일.Add(New Integer() {1, 27})
 
 
         '-------------------------------------------------
@@ -130,15 +130,15 @@ Partial Public Class frmSPACE
         For I = 1 To 4
             ' Builds 4 × 9 = 36 pairs in row-major order: {1,1}..{1,9}, then {2,1}..{2,9}, and so
             ' on up to {4,9}.
-            qqb.Add(New Integer() {I, 1})
-            qqb.Add(New Integer() {I, 2})
-            qqb.Add(New Integer() {I, 3})
-            qqb.Add(New Integer() {I, 4})
-            qqb.Add(New Integer() {I, 5})
-            qqb.Add(New Integer() {I, 6})
-            qqb.Add(New Integer() {I, 7})
-            qqb.Add(New Integer() {I, 8})
-            qqb.Add(New Integer() {I, 9})
+            al세금_품목.Add(New Integer() {I, 1})
+            al세금_품목.Add(New Integer() {I, 2})
+            al세금_품목.Add(New Integer() {I, 3})
+            al세금_품목.Add(New Integer() {I, 4})
+            al세금_품목.Add(New Integer() {I, 5})
+            al세금_품목.Add(New Integer() {I, 6})
+            al세금_품목.Add(New Integer() {I, 7})
+            al세금_품목.Add(New Integer() {I, 8})
+            al세금_품목.Add(New Integer() {I, 9})
         Next
 
 
@@ -146,11 +146,11 @@ Partial Public Class frmSPACE
         '세금_책번호(  수량 - 결재구분계좌 )
         '-------------------------------------------------
         For I = 1 To 5
-            ' qqc ends with seven pairs: {1,1} through {1,5}, then {0,7} and {2,0}.
-            qqc.Add(New Integer() {1, I})
+            ' al세금_합계금액 ends with seven pairs: {1,1} through {1,5}, then {0,7} and {2,0}.
+            al세금_합계금액.Add(New Integer() {1, I})
         Next
-        qqc.Add(New Integer() {0, 7})
-        qqc.Add(New Integer() {2, 0})
+        al세금_합계금액.Add(New Integer() {0, 7})
+        al세금_합계금액.Add(New Integer() {2, 0})
 
 
         '-------------------------------------------------
@@ -197,13 +197,13 @@ Partial Public Class frmSPACE
         Fp세금_합계금액.Sheets(0).Cells(1, 1, 1, 5).HorizontalAlignment = CellHorizontalAlignment.Right
 
         ' The flag stays raised for all five layout calls and drops only after the last one.
-        qrh = True
+        is그리드설정중 = True
         F폭줄디자인(Fp세금_책번호.Sheets(0), qpj, qpe)
         F폭줄디자인(Fp세금_상호.Sheets(0), qpk, qpf)
         F폭줄디자인(Fp세금_작성일.Sheets(0), qpl, qpg)
         F폭줄디자인(Fp세금_품목.Sheets(0), qpm, qph)
         F폭줄디자인(Fp세금_합계금액.Sheets(0), qpn, qpi)
-        qrh = False
+        is그리드설정중 = False
 
         '키입력방지
         F스프레드콘트롤키무력화(Fp세금_책번호)
@@ -235,9 +235,9 @@ Partial Public Class frmSPACE
             Fp회계전표.Sheets(0).RemoveRows(15, 8)
         End If
 
-        qrh = True
+        is그리드설정중 = True
         F폭줄디자인(Fp회계전표.Sheets(0), qqu, qqt)
-        qrh = False
+        is그리드설정중 = False
 
         F스프레드콘트롤키무력화(Fp회계전표)
 
@@ -481,9 +481,9 @@ END_:
 
         ' The flag is raised only while the margin control is set from the sheet.
         If iCol = 0 Then
-            qrh = True
+            is그리드설정중 = True
             up왼쪽여백.Value = Math.Max(up왼쪽여백.Minimum, Math.Min(up왼쪽여백.Maximum, CDec(Fp세금_책번호.Sheets(0).Columns(0).Width)))
-            qrh = False
+            is그리드설정중 = False
         End If
 
     End Sub
@@ -509,7 +509,7 @@ END_:
 
 
         If iRow = 0 Then
-            qrh = True
+            is그리드설정중 = True
             ' Setting NumericUpDown.Value outside Minimum..Maximum throws. In that case the
             ' control is set to Maximum and row 0 is set to that height.
             Try
@@ -518,7 +518,7 @@ END_:
                 up윗여백.Value = up윗여백.Maximum
                 Fp세금_책번호.Sheets(0).Rows(0).Height = System.Convert.ToSingle(up윗여백.Maximum)
             End Try
-            qrh = False
+            is그리드설정중 = False
         End If
 
 

@@ -16,13 +16,13 @@ Partial Public Class frmSPACE
     End Function
 
     ''' <summary>
-    ''' Sets up the three 거래 grids (qrv), with the cell types qrv and the later setups hand out.
+    ''' Sets up the three 거래 grids (F거래그리드설정), with the cell types F거래그리드설정 and the later setups hand out.
     ''' </summary>
     Private Sub F거래인쇄설정()
         If qre Is Nothing Then qre = New FarPoint.Win.Spread.CellType.TextCellType
         If qrf Is Nothing Then qrf = New FarPoint.Win.Spread.CellType.TextCellType
         If qrg Is Nothing Then qrg = New FarPoint.Win.Spread.CellType.TextCellType
-        qrv()
+        F거래그리드설정()
     End Sub
 
     ''' <summary>
@@ -56,7 +56,7 @@ Partial Public Class frmSPACE
     ''' Loads the margin boxes from the grids of the current tab (as a tab change does).
     ''' </summary>
     Private Sub F여백정보호출()
-        qsv(Me, EventArgs.Empty)
+        TabControl1_SelectedIndexChanged(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -65,7 +65,7 @@ Partial Public Class frmSPACE
     ''' </summary>
     Private Sub F기본값주기(ByVal sender As Object, ByVal e As EventArgs)
         Sub_세금계산서()
-        qrt()
+        F세금라벨셀표시()
     End Sub
 
     ''' <summary>
@@ -78,18 +78,18 @@ Partial Public Class frmSPACE
     ''' <summary>
     ''' Test print of the delivery statement, after the preview: the sample texts go back in.
     ''' </summary>
-    Private Sub qrs()
+    Private Sub F거래테스트샘플표시()
         Sub_SAMPLE()
     End Sub
 
     ''' <summary>
     ''' Test print of the tax invoice, before printing: the grids lose their lines and shading
-    ''' (qro), then get the sample texts (qrr).
+    ''' (F세금테스트인쇄준비), then get the sample texts (F세금테스트샘플표시).
     ''' </summary>
-    Private Sub qro()
+    Private Sub F세금테스트인쇄준비()
         F세금라인선감추기()
     End Sub
-    Private Sub qrr()
+    Private Sub F세금테스트샘플표시()
         Sub_세금계산서()
     End Sub
 

@@ -183,19 +183,19 @@ Partial Public Class frmSPACE
             ' For each stored pair, the row is taken from index 0 and the column from index 1, and
             ' that cell is given the RGB colour (192, 192, 255); the same colour is used for all
             ' three grids.
-            For z = 0 To qqp.Count - 1
-                x = qqp(z)(0)
-                y = qqp(z)(1)
+            For z = 0 To al거래_상호.Count - 1
+                x = al거래_상호(z)(0)
+                y = al거래_상호(z)(1)
                 Fp거래_상호_S.Cells.Get(x, y).BackColor = Color.FromArgb(192, 192, 255)
             Next
-            For z = 0 To qqq.Count - 1
-                x = qqq(z)(0)
-                y = qqq(z)(1)
+            For z = 0 To al거래_품목.Count - 1
+                x = al거래_품목(z)(0)
+                y = al거래_품목(z)(1)
                 Fp거래_품목S.Cells.Get(x, y).BackColor = Color.FromArgb(192, 192, 255)
             Next
-            For z = 0 To qqr.Count - 1
-                x = qqr(z)(0)
-                y = qqr(z)(1)
+            For z = 0 To al거래_품목48.Count - 1
+                x = al거래_품목48(z)(0)
+                y = al거래_품목48(z)(1)
                 Fp거래_품목48S.Cells.Get(x, y).BackColor = Color.FromArgb(192, 192, 255)
             Next
 
