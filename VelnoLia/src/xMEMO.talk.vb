@@ -121,29 +121,29 @@ Partial Public Class xMEMO_talk
     ''' DataTable fields stay Nothing until filled, so code reading them must check for Nothing
     ''' first.
     ''' </summary>
-    Private aunj As DataTable
-    Private aunk, aunl, aunm, aunn As String
+    Private dt메모 As DataTable
+    Private aunk, s수신자명단, aunm, aunn As String
     Private auno, aunp, aunq, aunr As String
     Private auns, aunt As DataTable
-    Private aunu As String
-    Private aunv As String
+    Private s직전덧글 As String
+    Private s직전덧글읽은사람 As String
     Private aunw As Integer
     Private aunx, auny, aunz As String
-    Private auoa() As String
-    Private auob() As System.Drawing.Color
+    Private a사번목록() As String
+    Private a사번색상() As System.Drawing.Color
     Private auoc, auod, auoe, auof As Boolean
     ''' <summary>
     ''' A Thread instance can be started only once, so rerunning the work needs a new Thread stored
     ''' here. Code on that thread must marshal to the UI thread before touching controls.
     ''' </summary>
-    Private auog As System.Threading.Thread
+    Private th덧글로드 As System.Threading.Thread
     ''' <summary>
     ''' FormWindowState defaults to Normal, whose value is 0.
     ''' </summary>
     Private auoh As FormWindowState
     Private auoi As CheckBox
     Private auoj As TextBox
-    Private auok As fp유틸
+    Private fp컬럼유틸 As fp유틸
     ''' <summary>
     ''' Font objects hold GDI resources and implement IDisposable. These start as Nothing.
     ''' </summary>

@@ -44,7 +44,7 @@ Partial Public Class xMEMO_talk
 		Dim 새글있음 As Boolean : Dim 참여중 As Boolean : Dim 최하단보는중 As Boolean : Dim 스크롤위치 As Boolean
 
 		Dim 수신자목록 As String = "" : Dim 읽은사람 As String = "" : Dim 앞단전체문자들 As String = "" : Dim 앞단전체메모 As String = ""
-		aunu = "" : aunv = "" : aunw = 0 : aunx = "" : auny = "" : aunz = "" : aunq = ""
+		s직전덧글 = "" : s직전덧글읽은사람 = "" : aunw = 0 : aunx = "" : auny = "" : aunz = "" : aunq = ""
 		Dim 전건일자 As String = "" : Dim 읽은사람표시 As String = "" : Dim 팝업문자 As String = ""
 		auns.Clear()
 		For i As Integer = 0 To aunt.Rows.Count - 1
@@ -61,7 +61,7 @@ Partial Public Class xMEMO_talk
 					' the previous drawn row, so two posts on the same day share one header.
 					If 전건일자 <> drLEFT(CStr(.Item("")), 10) Then
 						전건일자 = drLEFT(CStr(.Item("")), 10)
-						auqn(aunt.Rows(i), "", 전건일자 & "" & YOIL(CTOD(전건일자), False) & "", 읽은사람표시)
+						덧글행추가(aunt.Rows(i), "", 전건일자 & "" & YOIL(CTOD(전건일자), False) & "", 읽은사람표시)
 						앞단전체문자들 &= 전건일자
 					End If
 					' After the loop, aunx and auny hold the newest drawn post's values.
@@ -69,12 +69,12 @@ Partial Public Class xMEMO_talk
 					auny = CStr(.Item(""))
 					앞단전체문자들 &= .Item("") & .Item("") & .Item("") & 읽은사람표시
 					앞단전체메모 &= .Item("") & .Item("") & .Item("")
-					auqn(aunt.Rows(i), "", CStr(.Item("")), 읽은사람표시)
+					덧글행추가(aunt.Rows(i), "", CStr(.Item("")), 읽은사람표시)
 					' The user's own post stores its values for later use. Another user's post
 					' updates the popup label and may raise an urgent notice.
 					If .Item("") = config.xID Then
-						aunu = STRT(CStr(.Item("")), "", "")
-						aunv = 읽은사람
+						s직전덧글 = STRT(CStr(.Item("")), "", "")
+						s직전덧글읽은사람 = 읽은사람
 						aunw = CInt(.Item(""))
 					Else
 						팝업문자 = "" & .Item("") & "" & .Item("")
@@ -119,7 +119,7 @@ Partial Public Class xMEMO_talk
 			aumy = True
 		End If
 		If 둘째명령 Then
-			aupy()
+			사용자색상로딩()
 		End If
 		' When the user no longer takes part, aumw makes the one-second timer close the form, and
 		' nothing else is flagged.
@@ -138,7 +138,7 @@ Partial Public Class xMEMO_talk
 		If 앞단전체메모 <> auno Or 앞단전체문자들 <> aunp Then
 			' When the view is not at the bottom, scrolling is deferred so the reader's position
 			' is kept.
-			auqs(최하단보는중, 스크롤위치)
+			스크롤상태확인(최하단보는중, 스크롤위치)
 			If auoc AndAlso Not 최하단보는중 Then
 				If aunx <> config.xID AndAlso 앞단전체메모 <> auno Then
 					aumt = True
@@ -198,8 +198,8 @@ Partial Public Class xMEMO_talk
 			' The flag is set before the thread starts so a later tick cannot start a second load
 			' while this one runs.
 			auoe = True
-			auog = New Thread(AddressOf xM덧글_talk로드)
-			auog.Start(True)
+			th덧글로드 = New Thread(AddressOf xM덧글_talk로드)
+			th덧글로드.Start(True)
 			Exit Sub
 		End If
 		'***************************************************************************************************
@@ -269,7 +269,7 @@ Partial Public Class xMEMO_talk
 			cmd.ExecuteNonQuery()
 			trans.Commit()
 			' Reloads synchronously after commit so the new post shows before True is returned.
-			If auog IsNot Nothing AndAlso auog.IsAlive Then auog.Join()
+			If th덧글로드 IsNot Nothing AndAlso th덧글로드.IsAlive Then th덧글로드.Join()
 			xM덧글_talk로드(False)
 			auna = True
 		Catch ex As Exception
@@ -289,13 +289,13 @@ Partial Public Class xMEMO_talk
 		aumz = True
 	End Sub
 	Private Sub tb발신문자_KeyDown(ByVal 발신인 As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb발신문자.KeyDown
-		' Enter without Shift sends through aupu. Shift+Enter is left to the text box.
+		' Enter without Shift sends through bt전송_Click. Shift+Enter is left to the text box.
 		If e.KeyCode <> Keys.Return Then Exit Sub
 		If e.Shift Then Exit Sub
-		aupu(발신인, e)
+		bt전송_Click(발신인, e)
 	End Sub
 	'=============================================================================================================
-	Private Sub auph(ByVal 배경색 As Color)
+	Private Sub 배경색적용(ByVal 배경색 As Color)
 		' A stored, non-blank setting overrides the colour argument.
 		Dim 설정값 As String = cfgRead("", "", "")
 		If 설정값.Trim.Length > 0 Then

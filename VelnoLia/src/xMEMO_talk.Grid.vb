@@ -25,7 +25,7 @@ Partial Public Class xMEMO_talk
 
     Dim 심사코드 As Integer
 
-    Private Sub auqm(ByRef NO As Integer)
+    Private Sub 다음행확보(ByRef NO As Integer)
         If config.운영실제 = False Then Exit Sub
 
         NO = NO + 1
@@ -43,7 +43,7 @@ Partial Public Class xMEMO_talk
 
     End Sub
 
-    Private Sub auqn(ByVal dr As DataRow, ByVal mode As String, ByVal sang As String, ByVal NALJJA As String)
+    Private Sub 덧글행추가(ByVal dr As DataRow, ByVal mode As String, ByVal sang As String, ByVal NALJJA As String)
         If config.운영실제 = False Then Exit Sub
 
         Dim DROW As DataRow
@@ -239,7 +239,7 @@ Partial Public Class xMEMO_talk
         Timer실행중 = True
     End Sub
 
-    Private Sub auqs(ByRef 끝도달 As Boolean, ByRef 뷰포트비어있음 As Boolean)
+    Private Sub 스크롤상태확인(ByRef 끝도달 As Boolean, ByRef 뷰포트비어있음 As Boolean)
         If fp.GetViewportBottomRow(0) = fpS.RowCount - 1 Or fp.GetViewportBottomRow(1) = fpS.RowCount - 1 Then
             끝도달 = True
         Else

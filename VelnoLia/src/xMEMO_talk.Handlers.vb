@@ -7,13 +7,13 @@ Partial Public Class xMEMO_talk
 
     ''' <summary>
     ''' Rebuilds the popup menu captions and checks from current fields and config every time the
-    ''' menu opens (see aups), so the menu never shows stale settings.
+    ''' menu opens (see ctm덧글팝업메뉴_Opening), so the menu never shows stale settings.
     ''' </summary>
-    Private Sub aupk()
+    Private Sub 팝업메뉴갱신()
         With Me
             ' Counts recipient lines whose trimmed text begins with ▶. For example, "▶A", "▶B",
             ' "note" gives i = 2 and a caption of "공개:2 ▼".
-            Dim a() As String = Split(aunl, vbCrLf)
+            Dim a() As String = Split(s수신자명단, vbCrLf)
             Dim i, j As Integer
             For j = 0 To a.Length - 1
                 If a(j) Is Nothing = False Then
@@ -25,10 +25,10 @@ Partial Public Class xMEMO_talk
 
             ctm덧글_공개사용자표시2.Visible = False
             If i > 0 Then
-                Dim buf As String = SUBS(aunl, 1, aunl.Length - 1)
+                Dim buf As String = SUBS(s수신자명단, 1, s수신자명단.Length - 1)
                 buf = STRT(buf, "【사번:", "")
                 ' Long lists are cut to 20 characters plus "..." so the menu item stays narrow;
-                ' the full list is still shown on click through aupl.
+                ' the full list is still shown on click through ctm덧글_공개사용자표시_Click.
                 If buf.Length > 20 Then buf = util.drLEFT(buf, 20) & "..."
 
                 ctm덧글_공개사용자표시.Text = "공개:" & i & " ▼"
@@ -48,13 +48,13 @@ Partial Public Class xMEMO_talk
             If aunw > 0 Then
                 ctm덧글_직전덧글삭제2.Visible = True
                 ctm덧글_직전덧글삭제.Text = "삭제:"
-                ctm덧글_직전덧글삭제2.Text = util.drLEFT(aunu, 20)
+                ctm덧글_직전덧글삭제2.Text = util.drLEFT(s직전덧글, 20)
             Else
                 ctm덧글_직전덧글삭제.Text = "삭제 : 없음 ▼"
             End If
 
             ' Only the exact stored value "5000" counts as the short interval. The empty string
-            ' written by auqd, or a missing key, shows "높음".
+            ' written by ctm응답시간1_Click, or a missing key, shows "높음".
             Dim x응답대기시간값 As String = util.cfgRead("응답대기시간", "", "")
             If x응답대기시간값 = "5000" Then
                 ctm응답시간.Text = "낮음 ▼"
@@ -107,18 +107,18 @@ Partial Public Class xMEMO_talk
             End If
 
 
-            ' Looks up the current user's ID in the profile list loaded by aupy. If the ID is
+            ' Looks up the current user's ID in the profile list loaded by 사용자색상로딩. If the ID is
             ' missing or the arrays are empty, IndexOf returns -1 and the caption falls back to
             ' black.
-            Dim m = Array.IndexOf(auoa, config.xID)
+            Dim m = Array.IndexOf(a사번목록, config.xID)
             If m > -1 Then
-                ctm내덧글색상.ForeColor = auob(m)
+                ctm내덧글색상.ForeColor = a사번색상(m)
             Else
                 ctm내덧글색상.ForeColor = Color.Black
             End If
 
 
-            x = aunv.Trim
+            x = s직전덧글읽은사람.Trim
             x = STRT(x, "【사번:", "")
             x = SUBS(x, 1, x.Length - 1)
             If x.Length > 20 Then
@@ -137,15 +137,15 @@ Partial Public Class xMEMO_talk
         End With
     End Sub
 
-    Private Sub aupl(a As Object, b As EventArgs) Handles ctm덧글_공개사용자표시.Click, _
+    Private Sub ctm덧글_공개사용자표시_Click(a As Object, b As EventArgs) Handles ctm덧글_공개사용자표시.Click, _
         ctm덧글_공개사용자표시2.Click
         ' A blank recipient list gets a notice instead of an empty message box.
-        If aunl.Trim.Length = 0 Then
+        If s수신자명단.Trim.Length = 0 Then
             MsgBox("수신자명단이 없습니다!", vbInformation, "sender")
             Exit Sub
         End If
 
-        Dim s = aunl
+        Dim s = s수신자명단
         s = STRT(s, "【발신명단:", "")
         s = SUBS(s, 1, s.Length - 1)
         MsgBox(s, vbInformation, "sender")
@@ -153,11 +153,11 @@ Partial Public Class xMEMO_talk
 
     ''' <summary>
     ''' Runs the work queued by the boolean flags, always in this order: popup, window-open sound,
-    ''' window-open output, flash, the auql step, scroll, clear input. Each flag is cleared before
+    ''' window-open output, flash, the 본문행작성 step, scroll, clear input. Each flag is cleared before
     ''' its action runs, so one request produces one action even if the action is slow. Nothing runs
     ''' while config.x절전모드 is set.
     ''' </summary>
-    Private Sub aupm(a As Object, b As EventArgs) Handles tm100ms.Tick
+    Private Sub tm100ms_Tick(a As Object, b As EventArgs) Handles tm100ms.Tick
         If config.x절전모드 Then Exit Sub
 
         Dim x팝업유지 As Boolean
@@ -184,10 +184,10 @@ Partial Public Class xMEMO_talk
             aumv = True
         End If
 
-        ' If x팝업유지 is True after auqs, the panel is hidden, and both the auql step and the scroll
+        ' If x팝업유지 is True after 스크롤상태확인, the panel is hidden, and both the 본문행작성 step and the scroll
         ' to the last row are queued for the same tick.
         If auoc AndAlso (pn팝업.Visible Or aumv = True) Then
-            auqs(x팝업유지, x도착시간갱신)
+            스크롤상태확인(x팝업유지, x도착시간갱신)
             If x팝업유지 Then
                 pn팝업.Visible = False
                 aumv = False
@@ -212,15 +212,15 @@ Partial Public Class xMEMO_talk
 
         If auoc AndAlso aumy Then
             aumy = False
-            ' Calls auqb with False, so the alert sound plays only when the form is not active or
+            ' Calls 알림음재생 with False, so the alert sound plays only when the form is not active or
             ' is minimized.
-            auqb(False)
+            알림음재생(False)
             util.FlashForm(Me.Handle)
         End If
 
         If auoc AndAlso aumx Then
             aumx = False
-            auql()
+            본문행작성()
         End If
 
         If auoc AndAlso aumz Then
@@ -228,7 +228,7 @@ Partial Public Class xMEMO_talk
             ' An empty sheet is skipped, because SetActiveCell on row RowCount - 1 would then
             ' address row -1.
             If fpS.RowCount > 0 Then
-                fpS.SetActiveCell(fpS.RowCount - 1, auok.pos("단문", True, True))
+                fpS.SetActiveCell(fpS.RowCount - 1, fp컬럼유틸.pos("단문", True, True))
                 fp.ShowRow(aunb, fpS.RowCount - 1, FarPoint.Win.Spread.VerticalPosition.Center)
             End If
         End If
@@ -244,7 +244,7 @@ Partial Public Class xMEMO_talk
     ''' Files larger than 11,000,000 bytes are refused before anything else happens. For example, a
     ''' 12,000,000-byte file only shows the warning.
     ''' </summary>
-    Private Sub aupn(a As String)
+    Private Sub 파일올리기(a As String)
         If FileLen(a) > 11000000 Then
             util.SIGN("파일크기초과-11메가이상파일은전송불가합니다! 원본 파일을 압축하거나 크기를 줄여주세요.", 2, "이란트와", True, False, True)
             Exit Sub
@@ -254,13 +254,13 @@ Partial Public Class xMEMO_talk
         ' DoEvents lets the text box repaint with aunn before the worker thread starts.
         System.Windows.Forms.Application.DoEvents()
 
-        ' The transfer runs in aurm on a separate thread, with the path as the thread's start
+        ' The transfer runs in 파일올리기실행 on a separate thread, with the path as the thread's start
         ' parameter, so the UI stays responsive.
-        Dim oThread As New System.Threading.Thread(AddressOf aurm)
+        Dim oThread As New System.Threading.Thread(AddressOf 파일올리기실행)
         oThread.Start(a)
     End Sub
 
-    Private Sub aurm(a As String)
+    Private Sub 파일올리기실행(a As String)
         aunm = Path.GetFileName(a)
         Dim o As FileStream
         Dim r As StreamReader
@@ -291,18 +291,18 @@ Partial Public Class xMEMO_talk
     End Sub
 
 
-    Private Sub aupp(a As Object, b As DragEventArgs) Handles tb발신문자.DragDrop
-        ' A file drop sends only the first dropped file through aupn. A text drop replaces the
+    Private Sub tb발신문자_DragDrop(a As Object, b As DragEventArgs) Handles tb발신문자.DragDrop
+        ' A file drop sends only the first dropped file through 파일올리기. A text drop replaces the
         ' input text instead of appending to it.
         If b.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim s() As String = b.Data.GetData(DataFormats.FileDrop)
-            aupn(s(0))
+            파일올리기(s(0))
         ElseIf b.Data.GetDataPresent(DataFormats.Text) Then
             tb발신문자.Text = b.Data.GetData(DataFormats.Text)
         End If
     End Sub
 
-    Private Sub aupq(a As Object, b As DragEventArgs) Handles tb발신문자.DragEnter
+    Private Sub tb발신문자_DragEnter(a As Object, b As DragEventArgs) Handles tb발신문자.DragEnter
         ' The effect stays at its default for other formats, so only files and text can be
         ' dropped.
         If b.Data.GetDataPresent(DataFormats.FileDrop) Then
@@ -312,23 +312,23 @@ Partial Public Class xMEMO_talk
         End If
     End Sub
 
-    Private Sub aupr(a As Object, b As EventArgs) Handles 파일올리기ToolStripMenuItem.Click
+    Private Sub 파일올리기ToolStripMenuItem_Click(a As Object, b As EventArgs) Handles 파일올리기ToolStripMenuItem.Click
         Dim f As New OpenFileDialog
         f.InitialDirectory = config.XDIR
         f.Filter = "모두(*.*)|*.*"
         If f.ShowDialog = DialogResult.OK Then
-            aupn(f.FileName)
+            파일올리기(f.FileName)
         End If
     End Sub
 
-    Private Sub aups(a As Object, b As System.ComponentModel.CancelEventArgs) Handles ctm덧글팝업메뉴.Opening
-        aupk()
+    Private Sub ctm덧글팝업메뉴_Opening(a As Object, b As System.ComponentModel.CancelEventArgs) Handles ctm덧글팝업메뉴.Opening
+        팝업메뉴갱신()
     End Sub
 
-    Private Sub aupt(a As Object, b As EventArgs) Handles ctm덧글_직전덧글삭제.Click, _
+    Private Sub ctm덧글_직전덧글삭제_Click(a As Object, b As EventArgs) Handles ctm덧글_직전덧글삭제.Click, _
         ctm덧글_직전덧글삭제2.Click
         ' Answering No stops before any connection is opened.
-        Dim m = MsgBox(aunu & ": 삭제하시겠습니까?", vbYesNo, "삭제확인")
+        Dim m = MsgBox(s직전덧글 & ": 삭제하시겠습니까?", vbYesNo, "삭제확인")
         If m = vbNo Then Exit Sub
 
         Dim OleCon As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
@@ -349,7 +349,7 @@ Partial Public Class xMEMO_talk
         xM덧글_talk로드(False)
     End Sub
 
-    Private Sub aupu(a As Object, b As EventArgs) Handles bt전송.Click
+    Private Sub bt전송_Click(a As Object, b As EventArgs) Handles bt전송.Click
         If tb발신문자.Text.Trim.Length = 0 Then Exit Sub
 
         Dim s As String
@@ -366,9 +366,9 @@ Partial Public Class xMEMO_talk
         Me.F수정(s, True)
     End Sub
 
-    Private Sub aupv(a As Object, b As EventArgs) Handles tb발신문자.TextChanged
+    Private Sub tb발신문자_TextChanged(a As Object, b As EventArgs) Handles tb발신문자.TextChanged
         ' Keeps the send button disabled while the input is blank or whitespace, which matches the
-        ' check in aupu.
+        ' check in bt전송_Click.
         If tb발신문자.Text.Trim.Length > 0 Then
             bt전송.Enabled = True
         Else
@@ -376,28 +376,28 @@ Partial Public Class xMEMO_talk
         End If
     End Sub
 
-    Private Sub aupw(a As Object, b As EventArgs) Handles ctm종료.Click
+    Private Sub ctm종료_Click(a As Object, b As EventArgs) Handles ctm종료.Click
         Close()
     End Sub
 
-    Private Sub aupx(a As Object, b As EventArgs) Handles ctm덧글바탕색상.Click
+    Private Sub ctm덧글바탕색상_Click(a As Object, b As EventArgs) Handles ctm덧글바탕색상.Click
         Dim c As New ColorDialog
         c.FullOpen = True
         c.AnyColor = True
         If c.ShowDialog = DialogResult.OK Then
             ' Saves the colour as a string through util.F컬러문자열생성 and then applies it at once
-            ' through auph.
+            ' through 배경색적용.
             util.cfg("덧글바탕색상", util.F컬러문자열생성(c.Color))
-            auph(c.Color)
+            배경색적용(c.Color)
         End If
     End Sub
 
     ''' <summary>
-    ''' Rebuilds auoa and auob from profiles whose 부가정보 is '1'. The colour comes from SUBS(비고e, 16,
+    ''' Rebuilds a사번목록 and a사번색상 from profiles whose 부가정보 is '1'. The colour comes from SUBS(비고e, 16,
     ''' 15), and util.F컬러변환 falls back to black. With zero rows both arrays are sized to index -1,
     ''' which makes them empty.
     ''' </summary>
-    Private Sub aupy()
+    Private Sub 사용자색상로딩()
         Dim OleCon As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
         Dim Ole As String
 
@@ -408,40 +408,40 @@ Partial Public Class xMEMO_talk
         OleDa.Fill(OleDs)
         Dim color문자, 사번 As String
         Dim i As Integer
-        ReDim auoa(OleDs.Rows.Count - 1)
-        ReDim auob(OleDs.Rows.Count - 1)
+        ReDim a사번목록(OleDs.Rows.Count - 1)
+        ReDim a사번색상(OleDs.Rows.Count - 1)
         For i = 0 To OleDs.Rows.Count - 1
             Dim r As DataRow
             r = OleDs.Rows(i)
             color문자 = util.SUBS(util.NullToStr(r("비고e")), 16, 15)
             사번 = r("사번")
-            auoa(i) = 사번
-            auob(i) = util.F컬러변환(color문자, Color.Black)
+            a사번목록(i) = 사번
+            a사번색상(i) = util.F컬러변환(color문자, Color.Black)
         Next
     End Sub
 
-    Private Sub aupz(a As Object, b As EventArgs) Handles ctm내덧글색상.Click
+    Private Sub ctm내덧글색상_Click(a As Object, b As EventArgs) Handles ctm내덧글색상.Click
         Dim c As New ColorDialog
         c.FullOpen = True
         c.AnyColor = True
         If c.ShowDialog = DialogResult.OK Then
             ' The new colour is saved first and the profile arrays reloaded before xM덧글_talk로드(False)
-            ' runs, so the refresh sees the new colour. aumx then queues the auql step for the
+            ' runs, so the refresh sees the new colour. aumx then queues the 본문행작성 step for the
             ' next tick.
             XMEMO.profile내덧글색상(autokey, c.Color, Color.Black, True)
-            aupy()
+            사용자색상로딩()
             xM덧글_talk로드(False)
             aumx = True
         End If
     End Sub
 
-    Private Sub auqa(a As Object, b As EventArgs) Handles 도움말ToolStripMenuItem.Click
+    Private Sub 도움말ToolStripMenuItem_Click(a As Object, b As EventArgs) Handles 도움말ToolStripMenuItem.Click
         Dim o As New QNAhelp
         o.url = UtilWebService.url_Help(2474)
         o.Show()
     End Sub
 
-    Private Sub auqb(Optional a As Boolean = False)
+    Private Sub 알림음재생(Optional a As Boolean = False)
         ' The sound plays when forced through a, or when the window is not active or is minimized.
         ' An active, visible window stays silent.
         If a OrElse (aumq = False OrElse WindowState = FormWindowState.Minimized) Then
@@ -449,38 +449,38 @@ Partial Public Class xMEMO_talk
         End If
     End Sub
 
-    Private Sub auqc(a As Object, b As EventArgs) Handles ctm덧글_알림음.Click
+    Private Sub ctm덧글_알림음_Click(a As Object, b As EventArgs) Handles ctm덧글_알림음.Click
         ' Flips the check mark and stores "on" or "off" under "덧글알림".
         ctm덧글_알림음.Checked = Not ctm덧글_알림음.Checked
         util.cfg("덧글알림", util.StrIF(ctm덧글_알림음.Checked, "on", "off"))
     End Sub
 
-    Private Sub auqd(a As Object, b As EventArgs) Handles ctm응답시간1.Click
-        ' Stores "" rather than "10000". aupk treats any value other than "5000" as this setting.
+    Private Sub ctm응답시간1_Click(a As Object, b As EventArgs) Handles ctm응답시간1.Click
+        ' Stores "" rather than "10000". 팝업메뉴갱신 treats any value other than "5000" as this setting.
         tm덧글갱신.Interval = 10000
         util.cfg("응답대기시간", "")
         ctm응답시간1.Checked = True
         ctm응답시간2.Checked = False
     End Sub
 
-    Private Sub auqe(a As Object, b As EventArgs) Handles ctm응답시간2.Click
+    Private Sub ctm응답시간2_Click(a As Object, b As EventArgs) Handles ctm응답시간2.Click
         tm덧글갱신.Interval = 5000
         util.cfg("응답대기시간", "5000")
         ctm응답시간1.Checked = False
         ctm응답시간2.Checked = True
     End Sub
 
-    Private Sub auqf(a As Object, b As EventArgs) Handles ctm덧글_기본음.Click
-        ' An empty value is read back by aupk as the basic sound, the same as "default".
+    Private Sub ctm덧글_기본음_Click(a As Object, b As EventArgs) Handles ctm덧글_기본음.Click
+        ' An empty value is read back by 팝업메뉴갱신 as the basic sound, the same as "default".
         util.cfg("덧글알림음파일명", "")
         XMEMO_editNew.F알림음플레이()
     End Sub
 
-    Private Sub auqg(a As Object, b As EventArgs) Handles ctm덧글_조용히.Click
+    Private Sub ctm덧글_조용히_Click(a As Object, b As EventArgs) Handles ctm덧글_조용히.Click
         util.cfg("덧글알림음파일명", "none")
     End Sub
 
-    Private Sub auqh(a As Object, b As EventArgs) Handles ctm덧글_소리파일지정.Click
+    Private Sub ctm덧글_소리파일지정_Click(a As Object, b As EventArgs) Handles ctm덧글_소리파일지정.Click
         Dim OpenFileDlg As New OpenFileDialog
         OpenFileDlg.InitialDirectory = "C:\WINDOWS\Media"
         OpenFileDlg.Filter = "wav 음악파일(*.wav)|*.wav"
@@ -493,7 +493,7 @@ Partial Public Class xMEMO_talk
     ''' <summary>
     ''' Runs once: the timer disables itself, then minimizes the form unless is사이즈정상모드로열기 is set.
     ''' </summary>
-    Private Sub auqi(a As Object, b As EventArgs) Handles tm최소화.Tick
+    Private Sub tm최소화_Tick(a As Object, b As EventArgs) Handles tm최소화.Tick
         If config.x절전모드 Then Exit Sub
 
         tm최소화.Enabled = False
@@ -503,7 +503,7 @@ Partial Public Class xMEMO_talk
         End If
     End Sub
 
-    Private Sub auqj(a As Object, b As EventArgs) Handles ctm덧글_대화시각표시.Click
+    Private Sub ctm덧글_대화시각표시_Click(a As Object, b As EventArgs) Handles ctm덧글_대화시각표시.Click
         ctm덧글_대화시각표시.Checked = Not ctm덧글_대화시각표시.Checked
         If ctm덧글_대화시각표시.Checked Then
             util.cfg("덧글대화시각표시", "Y")
@@ -537,12 +537,12 @@ skip1:
         End If
     End Function
 
-    Private Sub auqk(a As Object, b As EventArgs) Handles ctm직전덧글읽은사용자.Click, _
+    Private Sub ctm직전덧글읽은사용자_Click(a As Object, b As EventArgs) Handles ctm직전덧글읽은사용자.Click, _
         ctm직전덧글읽은사용자2.Click
         ' Does nothing when the reader list is blank. Otherwise the list is passed through STRT
         ' and SUBS, as the menu caption is, and shown in full.
-        If aunv.Trim = "" Then Exit Sub
-        Dim s = STRT(aunv, "【사번:", "")
+        If s직전덧글읽은사람.Trim = "" Then Exit Sub
+        Dim s = STRT(s직전덧글읽은사람, "【사번:", "")
         s = SUBS(s, 1, s.Length - 1)
         MsgBox(s, vbInformation, "sender")
     End Sub

@@ -201,7 +201,7 @@ Partial Public Class xMEMO_talk
         Dim st글자색 As String = ""
 
         txt덧글.Font = F폰트변환(SUBS(서식, 2, 30), "", "")
-        Call auph(F컬러변환(SUBS(서식, 32, 15)))
+        Call 배경색적용(F컬러변환(SUBS(서식, 32, 15)))
         st위치 = SUBS(서식, 47, 18)
         st글자색 = SUBS(서식, 69, 15)
 
