@@ -11,7 +11,7 @@ Partial Public Class frmEDI
     ''' Fires on each selection change, so visibility tracks the current index; no selection (-1)
     ''' hides both controls.
     ''' </summary>
-    Private Sub pld(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb기본계정.SelectedIndexChanged
+    Private Sub cb기본계정_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb기본계정.SelectedIndexChanged
 
         ' Only indices 9 and 10 show the label.
         lb납품예정일.Visible = IIf(cb기본계정.SelectedIndex = 9 Or cb기본계정.SelectedIndex = 10, True, False)

@@ -10,7 +10,7 @@ Partial Public Class frmEDI
     ''' fails. It returns True once the transaction commits, even when the final update of the sales
     ''' record fails.
     ''' </summary>
-    Private Function plc(ByVal con매출 As OleDbConnection, ByVal conJEGO As OleDbConnection, ByVal nRow As Integer) As Boolean
+    Private Function 전자계산서작성(ByVal con매출 As OleDbConnection, ByVal conJEGO As OleDbConnection, ByVal nRow As Integer) As Boolean
         Dim sv외부 As FarPoint.Win.Spread.SheetView
         Dim cmd매출 As OleDbCommand
         Dim cmdPLC매출 As OleDbCommand
@@ -139,21 +139,21 @@ Partial Public Class frmEDI
 
             Dim nDate As String
 
-            ' Each source value is read from row nRow in the column that pjj.pos finds for the
+            ' Each source value is read from row nRow in the column that fp외부유틸.pos finds for the
             ' given column descriptor string.
             sv외부 = Fp외부.Sheets(0)
             ' nSede is the row's key for the closing update (WHERE SERA=).
-            nSede = util.drVAL(sv외부.Cells(nRow, pjj.pos("매출 횟수,int;#4;0; ;0", True, True)).Text, True)
+            nSede = util.drVAL(sv외부.Cells(nRow, fp외부유틸.pos("매출 횟수,int;#4;0; ;0", True, True)).Text, True)
 
-            nACPNO = sv외부.Cells(nRow, pjj.pos("매출번호,text;L15;0; ;0", True, True)).Text.Trim
+            nACPNO = sv외부.Cells(nRow, fp외부유틸.pos("매출번호,text;L15;0; ;0", True, True)).Text.Trim
             ' nDate is the date cell text from its third character onward; STIME and AC01ACPN are
             ' both derived from it.
-            nDate = util.SUBS(sv외부.Cells(nRow, pjj.pos("일자,text;L10;0; ;0", True, True)).Text, 3, 10000000).Trim
-            nKijunNo = util.drVAL(sv외부.Cells(nRow, pjj.pos("번호,numc;L6;0; ;0", True, True)).Text, True)
-            임시로 = sv외부.Cells(nRow, pjj.pos("일자구분,text;L1;0; ;0", True, True)).Value
+            nDate = util.SUBS(sv외부.Cells(nRow, fp외부유틸.pos("일자,text;L10;0; ;0", True, True)).Text, 3, 10000000).Trim
+            nKijunNo = util.drVAL(sv외부.Cells(nRow, fp외부유틸.pos("번호,numc;L6;0; ;0", True, True)).Text, True)
+            임시로 = sv외부.Cells(nRow, fp외부유틸.pos("일자구분,text;L1;0; ;0", True, True)).Value
 
-            수금금액 = util.ROUND(util.drVAL(sv외부.Cells(nRow, pjj.pos("총금액,num;L15;0; ;0", True, True)).Text, True) / 1.1, 0)
-            현금금액 = util.drVAL(sv외부.Cells(nRow, pjj.pos("총금액,num;L15;0; ;0", True, True)).Text, True) - 수금금액
+            수금금액 = util.ROUND(util.drVAL(sv외부.Cells(nRow, fp외부유틸.pos("총금액,num;L15;0; ;0", True, True)).Text, True) / 1.1, 0)
+            현금금액 = util.drVAL(sv외부.Cells(nRow, fp외부유틸.pos("총금액,num;L15;0; ;0", True, True)).Text, True) - 수금금액
 
             Dim nCss사업자 As String
 
@@ -280,7 +280,7 @@ Partial Public Class frmEDI
                 ' AC01ACPN repeats the year string used for STIME.
                 nySet1 = util.STRT(util.YEAR4(nDate), " ", "")
                 .Parameters("AC01ACPN").Value = nySet1
-                .Parameters("AC01DESC").Value = util.drLEFT(sv외부.Cells(nRow, pjj.pos("내용,text;L30;0; ;0", True, True)).Text, 90)
+                .Parameters("AC01DESC").Value = util.drLEFT(sv외부.Cells(nRow, fp외부유틸.pos("내용,text;L30;0; ;0", True, True)).Text, 90)
                 .Parameters("AC01PUCD").Value = ""
                 ' The two PU amounts are sent empty; the net goes to AC01JEAM and the tax to
                 ' AC01SUAM.

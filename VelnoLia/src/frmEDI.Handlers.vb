@@ -7,41 +7,41 @@ Partial Public Class frmEDI
     ''' Worker thread created by pks to run EDI수주입고처리. pkd aborts it when the close/cancel button is in
     ''' its running state.
     ''' </summary>
-    Dim phw As System.Threading.Thread
+    Dim th수주입고 As System.Threading.Thread
     ''' <summary>
     ''' Progress counter. pkn copies it into PBar1 only while it is no larger than the bar's
     ''' Maximum, and pko resets it to 0.
     ''' </summary>
-    Dim phx As Integer
+    Dim n진행값 As Integer
     ''' <summary>
     ''' Completion flag. pko(True) clears it, and each timer tick checks it to return the form to
     ''' its idle layout.
     ''' </summary>
-    Dim phy As Boolean
+    Dim is완료 As Boolean
     ''' <summary>
     ''' Run start time in seconds from util.ToSECOND, set by pko(True). Timer ticks subtract it from
     ''' the current seconds to show the elapsed time.
     ''' </summary>
-    Dim phz As Integer
+    Dim n시작초 As Integer
     ''' <summary>
     ''' Indexed by cb양식.SelectedIndex in pkk, so it needs at least as many entries as that combo has
     ''' items.
     ''' </summary>
-    Dim pie() As Integer
+    Dim a양식번호() As Integer
 
     ''' <summary>
     ''' Filled in pkg from the outside-slip table, I10품목 and BA직원, in that order. Each view below
     ''' wraps the table of the same position.
     ''' </summary>
-    Dim pil, pim, pin As DataTable
-    Dim pio, pip, piq As DataView
+    Dim 외부전표Table, 품목Table, 직원Table As DataTable
+    Dim 외부전표Cache, 품목Cache, 직원Cache As DataView
 
     ''' <summary>
     ''' Reused for all three queries in pkg, so after loading it holds only the staff-table adapter.
     ''' </summary>
-    Dim pir As OleDb.OleDbDataAdapter
+    Dim da조회 As OleDb.OleDbDataAdapter
 
-    Dim pjj As fp유틸
+    Dim fp외부유틸 As fp유틸
 
     ''' <summary>
     ''' pki ignores start-row changes until pjl is true. pks clears pjm before starting the worker
@@ -60,7 +60,7 @@ Partial Public Class frmEDI
         If bt종료.Text.Trim = KeyLock.key.decrypt(859) Then
             Me.Close()
         Else
-            phw.Abort()
+            th수주입고.Abort()
             pko(False)
             Fp외부.Sheets(0).RowCount = 0
         End If
@@ -88,7 +88,7 @@ Partial Public Class frmEDI
 #Region "pkg [DB 연결 및 데이타테이블 생성]"
     ''' <summary>
     ''' The caller owns CONN. Only the two staff values compared here get real slip rows. Any other
-    ''' user gets the "1=2" query, which returns zero rows but still the column schema, so pil stays
+    ''' user gets the "1=2" query, which returns zero rows but still the column schema, so 외부전표Table stays
     ''' usable. The check boxes are read only here, so changing them takes effect only when pkg runs
     ''' again.
     ''' </summary>
@@ -105,55 +105,55 @@ Partial Public Class frmEDI
             Query = "select * from CM외부전표 where 1=2 order by NO"
         End If
 
-        pir = New OleDb.OleDbDataAdapter(Query, CONN)
-        pil = New DataTable
-        pir.Fill(pil)
+        da조회 = New OleDb.OleDbDataAdapter(Query, CONN)
+        외부전표Table = New DataTable
+        da조회.Fill(외부전표Table)
 
         ' CurrentRows hides deleted rows and shows edited values. The Sort set below decides which
         ' column the view is ordered and searched by.
-        pio = New DataView(pil)
-        pio.RowStateFilter = DataViewRowState.CurrentRows
+        외부전표Cache = New DataView(외부전표Table)
+        외부전표Cache.RowStateFilter = DataViewRowState.CurrentRows
 
         If ck거래처사업번호연동.Checked = True Then
             ' Each row's column is rewritten from another column through util.STRT and Trim before
             ' sorting, so the sort key holds the cleaned value. The edits mark the rows Modified,
             ' and the CurrentRows filter still includes them.
-            For I = 0 To pil.Rows.Count - 1
-                Dim r = pil.Rows(I)
+            For I = 0 To 외부전표Table.Rows.Count - 1
+                Dim r = 외부전표Table.Rows(I)
                 r.Item(KeyLock.key.decrypt(861)) = util.STRT(r.Item(KeyLock.key.decrypt(862)).ToString, KeyLock.key.decrypt(863), "").Trim
                 r = Nothing
             Next
-            pio.Sort = KeyLock.key.decrypt(864)
+            외부전표Cache.Sort = KeyLock.key.decrypt(864)
         Else
-            pio.Sort = KeyLock.key.decrypt(865)
+            외부전표Cache.Sort = KeyLock.key.decrypt(865)
         End If
 
         QueryOrder = " select * from I10품목"
 
-        pir = New OleDb.OleDbDataAdapter(QueryOrder, CONN)
-        pim = New DataTable
-        pir.Fill(pim)
+        da조회 = New OleDb.OleDbDataAdapter(QueryOrder, CONN)
+        품목Table = New DataTable
+        da조회.Fill(품목Table)
 
-        pip = New DataView(pim)
-        pip.RowStateFilter = DataViewRowState.CurrentRows
+        품목Cache = New DataView(품목Table)
+        품목Cache.RowStateFilter = DataViewRowState.CurrentRows
         If ck품목내부코드연동.Checked = True Then
-            pip.Sort = KeyLock.key.decrypt(866)
+            품목Cache.Sort = KeyLock.key.decrypt(866)
         Else
-            pip.Sort = KeyLock.key.decrypt(867)
+            품목Cache.Sort = KeyLock.key.decrypt(867)
         End If
 
         QueryOrder = " select * from BA직원"
 
-        pir = New OleDb.OleDbDataAdapter(QueryOrder, CONN)
-        pin = New DataTable
-        pir.Fill(pin)
+        da조회 = New OleDb.OleDbDataAdapter(QueryOrder, CONN)
+        직원Table = New DataTable
+        da조회.Fill(직원Table)
 
-        piq = New DataView(pin)
-        piq.RowStateFilter = DataViewRowState.CurrentRows
+        직원Cache = New DataView(직원Table)
+        직원Cache.RowStateFilter = DataViewRowState.CurrentRows
         If ck사원내부코드연동.Checked = True Then
-            piq.Sort = KeyLock.key.decrypt(868)
+            직원Cache.Sort = KeyLock.key.decrypt(868)
         Else
-            piq.Sort = KeyLock.key.decrypt(869)
+            직원Cache.Sort = KeyLock.key.decrypt(869)
         End If
 
         Me.Cursor = Cursors.Arrow
@@ -204,9 +204,9 @@ Partial Public Class frmEDI
 
 #Region "pkk [양식변경]"
     Private Sub pkk(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
-        ' The dialog gets the pie entry for the layout currently chosen in cb양식. The three reloads
+        ' The dialog gets the a양식번호 entry for the layout currently chosen in cb양식. The three reloads
         ' run only when it returns OK.
-        Dim frm = New frm양식변경(pie(cb양식.SelectedIndex))
+        Dim frm = New frm양식변경(a양식번호(cb양식.SelectedIndex))
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             pju()
             pjw()
@@ -358,7 +358,7 @@ Partial Public Class frmEDI
 
 #Region "pkm"
     ''' <summary>
-    ''' The timer runs on the UI thread and polls phx and phy, so all control updates for a run
+    ''' The timer runs on the UI thread and polls n진행값 and is완료, so all control updates for a run
     ''' happen here rather than in the worker.
     ''' </summary>
     Private Sub pkm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -367,19 +367,19 @@ Partial Public Class frmEDI
 
         ' For example, start 36000 s and now 36075 s gives XTIME 75, shown through util.ToTIME. A
         ' zero or negative value leaves the label unchanged.
-        Dim XTIME As Integer = CType(util.ToSECOND(Now) - phz, Integer)
+        Dim XTIME As Integer = CType(util.ToSECOND(Now) - n시작초, Integer)
         If XTIME > 0 Then lbTIME.Text = util.ToTIME(XTIME, False)
 
-        If phy = True Then pko(False) : Fp외부.Visible = True
+        If is완료 = True Then pko(False) : Fp외부.Visible = True
     End Sub
 #End Region
 
 #Region "pkn"
     Private Sub pkn()
         ' Maximum ≤ 0 would divide by zero below, and a value above Maximum would make the Value
-        ' setter throw. Example: phx 37 of Maximum 200 shows 18.5 with the suffix.
-        If PBar1.Maximum <= 0 Or phx > PBar1.Maximum Then Exit Sub
-        PBar1.Value = phx
+        ' setter throw. Example: n진행값 37 of Maximum 200 shows 18.5 with the suffix.
+        If PBar1.Maximum <= 0 Or n진행값 > PBar1.Maximum Then Exit Sub
+        PBar1.Value = n진행값
         lbPer.Text = util.ROUND((PBar1.Value / PBar1.Maximum) * 100, 1) & KeyLock.key.decrypt(914)
 
     End Sub
@@ -393,13 +393,13 @@ Partial Public Class frmEDI
     Private Sub pko(ByVal running As Boolean)
         Timer1.Enabled = running : gb기본사항.Enabled = Not running : bt전표생성.Enabled = Not running : gb핸디터미널.Enabled = Not running
         If running = True Then
-            phz = util.ToSECOND(Now) : phy = False : bt종료.Text = KeyLock.key.decrypt(916) : Fp외부.Visible = False
+            n시작초 = util.ToSECOND(Now) : is완료 = False : bt종료.Text = KeyLock.key.decrypt(916) : Fp외부.Visible = False
         Else
             Me.Cursor = Cursors.Arrow
             bt종료.Text = KeyLock.key.decrypt(918)
             Fp외부.Visible = True
         End If
-        phx = 0 : pkn()
+        n진행값 = 0 : pkn()
     End Sub
 #End Region
 
@@ -483,15 +483,15 @@ Partial Public Class frmEDI
                     ' A row is convertible when the first column is blank and at least one of the
                     ' two numeric columns is above zero. Values 0 and 3 show the row; 0 and 0 hide
                     ' it.
-                    If .Cells(J, pjj.pos(KeyLock.key.decrypt(923), True, True)).Text = "" AndAlso _
-                        (.Cells(J, pjj.pos(KeyLock.key.decrypt(924), True, True)).Value > 0 Or .Cells(J, pjj.pos(KeyLock.key.decrypt(925), True, True)).Value > 0) Then
+                    If .Cells(J, fp외부유틸.pos(KeyLock.key.decrypt(923), True, True)).Text = "" AndAlso _
+                        (.Cells(J, fp외부유틸.pos(KeyLock.key.decrypt(924), True, True)).Value > 0 Or .Cells(J, fp외부유틸.pos(KeyLock.key.decrypt(925), True, True)).Value > 0) Then
                         .Rows(J).Visible = True
                     Else
                         .Rows(J).Visible = False
                     End If
                 ElseIf rdtab변환오류.Checked Then
                     ' The error view shows exactly the rows whose column text is non-empty.
-                    If .Cells(J, pjj.pos(KeyLock.key.decrypt(926), True, True)).Text = "" Then
+                    If .Cells(J, fp외부유틸.pos(KeyLock.key.decrypt(926), True, True)).Text = "" Then
                         .Rows(J).Visible = False
                     Else
                         .Rows(J).Visible = True
@@ -505,14 +505,14 @@ Partial Public Class frmEDI
 
 #Region "pks [실행]"
     Private Sub pks(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt새로고침.Click
-        ' A run is refused with a message when pjj.pos returns an index above -1 for that column.
+        ' A run is refused with a message when fp외부유틸.pos returns an index above -1 for that column.
         ' Otherwise the form switches to running and EDI수주입고처리 starts on a new thread.
-        If pjj.pos(KeyLock.key.decrypt(927), False, False) > -1 Then MsgBox(KeyLock.key.decrypt(928)) : Exit Sub
+        If fp외부유틸.pos(KeyLock.key.decrypt(927), False, False) > -1 Then MsgBox(KeyLock.key.decrypt(928)) : Exit Sub
 
         pko(True)
         pjm = False
-        phw = New System.Threading.Thread(AddressOf EDI수주입고처리)
-        phw.Start()
+        th수주입고 = New System.Threading.Thread(AddressOf EDI수주입고처리)
+        th수주입고.Start()
     End Sub
 #End Region
 
@@ -524,7 +524,7 @@ Partial Public Class frmEDI
 
         Dim Max As Integer = Fp외부.Sheets(0).ActiveRowIndex
 
-        Dim xCust As String = Fp외부.Sheets(0).Cells(Max, pjj.pos("거래처", True, True)).Text
+        Dim xCust As String = Fp외부.Sheets(0).Cells(Max, fp외부유틸.pos("거래처", True, True)).Text
         Dim Ret() As String = MAINUT3.G_EDIT(0, xCust, False, True, False, True)
     End Sub
 #End Region

@@ -19,7 +19,7 @@ Partial Public Class frmEDI
     ''' Builds and runs one INSERT into saupmu for grid row nRow. dbcon must already be open,
     ''' because it is used both for the insert and for the two lookups.
     ''' </summary>
-    Private Function pla(ByVal dbcon As System.Data.OleDb.OleDbConnection, ByVal nRow As Integer) As Boolean
+    Private Function Saupmu입력(ByVal dbcon As System.Data.OleDb.OleDbConnection, ByVal nRow As Integer) As Boolean
         Dim nMyegmok As Integer, strDate As String
         Dim nNo As Integer, nSuga As Decimal, nBuga As Decimal
         Dim dbCmd As System.Data.OleDb.OleDbCommand, strMyunsse As String
@@ -27,18 +27,18 @@ Partial Public Class frmEDI
         Dim strKojuSaup As String, strKojuName As String, stSaup As String, stJucode As String
         ' Rows are always read from Sheets(0), whichever sheet the user is viewing.
         Dim mySheet = Fp외부.Sheets(0)
-        stSaup = mySheet.Cells(nRow, pjj.pos("거래처사업자번호", True, True)).Text.Trim
-        strDate = SUBS(mySheet.Cells(nRow, pjj.pos("계산서일자", True, True)).Text, 3, 10000000).Trim
-        nNo = CInt(drVAL(mySheet.Cells(nRow, pjj.pos("계산서번호", True, True)).Text, True))
-        nMyegmok = CInt(mySheet.Cells(nRow, pjj.pos("거래처코드", True, True)).Value)
+        stSaup = mySheet.Cells(nRow, fp외부유틸.pos("거래처사업자번호", True, True)).Text.Trim
+        strDate = SUBS(mySheet.Cells(nRow, fp외부유틸.pos("계산서일자", True, True)).Text, 3, 10000000).Trim
+        nNo = CInt(drVAL(mySheet.Cells(nRow, fp외부유틸.pos("계산서번호", True, True)).Text, True))
+        nMyegmok = CInt(mySheet.Cells(nRow, fp외부유틸.pos("거래처코드", True, True)).Value)
         ' Worked example: a total of 110000 divided by 1.1 and rounded to 0 decimals gives a
         ' supply amount of 100000. A total of 55000 gives 50000.
-        nSuga = ROUND(drVAL(mySheet.Cells(nRow, pjj.pos("총금액", True, True)).Text, True) / 1.1, 0)
+        nSuga = ROUND(drVAL(mySheet.Cells(nRow, fp외부유틸.pos("총금액", True, True)).Text, True) / 1.1, 0)
         ' nBuga is the 부가세금액 cell value. For example, a cell value of 10000 gives 10000.
-        nBuga = drVAL(mySheet.Cells(nRow, pjj.pos("부가세금액", True, True)).Text, True)
+        nBuga = drVAL(mySheet.Cells(nRow, fp외부유틸.pos("부가세금액", True, True)).Text, True)
         ' bSuSum is never changed after this line, so Sa_Gubun below is always IntIF(False, 1, 0).
         bSuSum = False
-        strKojuSaup = mySheet.Cells(nRow, pjj.pos("공급자사업자번호", True, True)).Text
+        strKojuSaup = mySheet.Cells(nRow, fp외부유틸.pos("공급자사업자번호", True, True)).Text
         strKojuName = "(주)syronia"
         stJucode = $"{0}"
         dtDate = CTOD(strDate)
@@ -128,7 +128,7 @@ Partial Public Class frmEDI
         ' result is False when the insert fails.
         Try
             dbCmd.ExecuteNonQuery()
-            pla = True
+            Saupmu입력 = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -72,24 +72,24 @@ Partial Public Class frmEDI
         ' never seen.
         Dim shX As FarPoint.Win.Spread.SheetView = Fp외부.Sheets(0)
 
-        Dim s계산서번호 As String = shX.Cells(nRow, pjj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282204), True, True)).Text.Trim()
+        Dim s계산서번호 As String = shX.Cells(nRow, fp외부유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282204), True, True)).Text.Trim()
         ' The cell text goes through util.SUBS with 3 and 10000000, then is trimmed. This
         ' value is the only input to the three util.YEAR4 calls below.
-        Dim s작성일자 As String = util.SUBS(shX.Cells(nRow, pjj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282216), True, True)).Text, 3, 10000000).Trim()
+        Dim s작성일자 As String = util.SUBS(shX.Cells(nRow, fp외부유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282216), True, True)).Text, 3, 10000000).Trim()
         ' CInt throws if the value from util.drVAL cannot be converted, and that happens
         ' outside the Try.
-        Dim n출력순서 As Integer = CInt(util.drVAL(shX.Cells(nRow, pjj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282224), True, True)).Text, True))
+        Dim n출력순서 As Integer = CInt(util.drVAL(shX.Cells(nRow, fp외부유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282224), True, True)).Text, True))
         ' Uses the cell's Value, not its Text. An empty cell gives CInt(Nothing) = 0, while a
         ' non-numeric value throws before anything is sent.
-        Dim n거래처 As Integer = CInt(shX.Cells(nRow, pjj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282236), True, True)).Value)
+        Dim n거래처 As Integer = CInt(shX.Cells(nRow, fp외부유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282236), True, True)).Value)
         ' The grid column is the VAT-inclusive total, and dividing by 1.1 backs out the supply
         ' value, rounded by util.ROUND to 0 decimals. Example: a total of 1,000 gives 909.09…,
         ' so supply is 909.
-        Dim n공급가액 As Decimal = util.ROUND(CDec(util.drVAL(shX.Cells(nRow, pjj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282254), True, True)).Text, True) / 1.1), 0)
+        Dim n공급가액 As Decimal = util.ROUND(CDec(util.drVAL(shX.Cells(nRow, fp외부유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282254), True, True)).Text, True) / 1.1), 0)
         ' VAT is the total minus the rounded supply, not supply × 0.1, so supply plus VAT
         ' always rebuilds the grid total. Example: 1,000 − 909 = 91, where 909 × 0.1 would
         ' give 90.9.
-        Dim n부가세 As Decimal = CDec(util.drVAL(shX.Cells(nRow, pjj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282262), True, True)).Text, True) - CDbl(n공급가액))
+        Dim n부가세 As Decimal = CDec(util.drVAL(shX.Cells(nRow, fp외부유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1282262), True, True)).Text, True) - CDbl(n공급가액))
         ' The company number is used only as input to the VatUtil.sv공급자대체 calls below.
         Dim s회사번호 As String = config.svCOMPNO
 
@@ -173,7 +173,7 @@ Partial Public Class frmEDI
             ' ExecuteScalar returns the first column of the first row. No row gives Nothing,
             ' which CStr turns into an empty string, while a DBNull result makes CStr throw,
             ' and that is caught below.
-            shX.Cells(nRow, pjj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1284674), True, True)).Text = CStr(cms.ExecuteScalar())
+            shX.Cells(nRow, fp외부유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1284674), True, True)).Text = CStr(cms.ExecuteScalar())
         Catch ex As Exception
             ' The error text is built from ex.Message and then the function returns False, so
             ' the caller gets only the Boolean.

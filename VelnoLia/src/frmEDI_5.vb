@@ -6,7 +6,7 @@ Partial Public Class frmEDI
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' phw holds the background thread started after an Excel load; pit holds the issue-type code
+    ''' th수주입고 holds the background thread started after an Excel load; pit holds the issue-type code
     ''' for the scanner row being converted; pjm is False when EDI수주입고처리 runs on that thread after an
     ''' Excel load and True when EDI수주입고처리 runs directly after a scanner conversion.
     ''' </summary>
@@ -46,28 +46,28 @@ Partial Public Class frmEDI
                 Exit Sub
             End Try
             With Fp외부.Sheets(0)
-                ' Identifier-style columns, located by header name through pjj.pos, get
+                ' Identifier-style columns, located by header name through fp외부유틸.pos, get
                 ' util_Farpoint's text cell type.
-                .Columns(pjj.pos("사업자번호", True, True)).CellType = util_Farpoint.TxtCell
-                .Columns(pjj.pos("상호", True, True)).CellType = util_Farpoint.TxtCell
-                .Columns(pjj.pos("대표자", True, True)).CellType = util_Farpoint.TxtCell
-                .Columns(pjj.pos("전화번호", True, True)).CellType = util_Farpoint.TxtCell
-                .Columns(pjj.pos("계산서승인번호1", True, True)).CellType = util_Farpoint.TxtCell
-                .Columns(pjj.pos("주민번호", True, True)).CellType = util_Farpoint.TxtCell
-                .Columns(pjj.pos("업태", True, True)).CellType = util_Farpoint.TxtCell
-                .Columns(pjj.pos("종목", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("사업자번호", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("상호", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("대표자", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("전화번호", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("계산서승인번호1", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("주민번호", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("업태", True, True)).CellType = util_Farpoint.TxtCell
+                .Columns(fp외부유틸.pos("종목", True, True)).CellType = util_Farpoint.TxtCell
 
-                .Columns(pjj.pos("계산서발행일", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
-                .Columns(pjj.pos("전자매체구분", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
-                .Columns(pjj.pos("발행유형", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
-                .Columns(pjj.pos("영수청구구분", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
+                .Columns(fp외부유틸.pos("계산서발행일", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
+                .Columns(fp외부유틸.pos("전자매체구분", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
+                .Columns(fp외부유틸.pos("발행유형", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
+                .Columns(fp외부유틸.pos("영수청구구분", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.General
             End With
             ' pko(True) runs on the UI thread before the worker starts, and pjm is reset to the
             ' Excel-path value.
             pko(True)
             pjm = False
-            phw = New Thread(AddressOf EDI수주입고처리)
-            phw.Start()
+            th수주입고 = New Thread(AddressOf EDI수주입고처리)
+            th수주입고.Start()
         Else
             Me.Cursor = Cursors.Arrow
         End If
@@ -139,16 +139,16 @@ Partial Public Class frmEDI
 
 
             With Fp외부.Sheets(0)
-                .Cells(index, pjj.pos("사업자번호", True, True)).CellType = util_Farpoint.TxtCell
-                .Cells(index, pjj.pos("계산서승인번호1", True, True)).CellType = util_Farpoint.TxtCell
+                .Cells(index, fp외부유틸.pos("사업자번호", True, True)).CellType = util_Farpoint.TxtCell
+                .Cells(index, fp외부유틸.pos("계산서승인번호1", True, True)).CellType = util_Farpoint.TxtCell
 
                 ' pit is written as cell text, followed by field 1 as the business name, field 2
                 ' as the ID number and the signed quantity as the count.
-                .Cells(index, pjj.pos("발행유형", True, True)).Text = pit
+                .Cells(index, fp외부유틸.pos("발행유형", True, True)).Text = pit
 
-                .Cells(index, pjj.pos("상호", True, True)).Text = strR(1)
-                .Cells(index, pjj.pos("주민번호", True, True)).Text = strR(2)
-                .Cells(index, pjj.pos("매수", True, True)).Text = aR
+                .Cells(index, fp외부유틸.pos("상호", True, True)).Text = strR(1)
+                .Cells(index, fp외부유틸.pos("주민번호", True, True)).Text = strR(2)
+                .Cells(index, fp외부유틸.pos("매수", True, True)).Text = aR
             End With
         Next
         pjm = True
