@@ -24,27 +24,27 @@ Public Class clsDbDrPart
         End Get
     End Property
     Overloads Function Find(ByVal Code As Integer) As Boolean
-        If Find(kml(CStr(Code), eHowSearchPart.Code)) Then
+        If Find(FindSQL(CStr(Code), eHowSearchPart.Code)) Then
             Return True
         Else
             Return False
         End If
     End Function
     Overloads Function Find(ByVal mSearchString As String, ByVal mHowSearch As eHowSearchPart) As Boolean
-        If Find(kml(mSearchString, mHowSearch)) Then
+        If Find(FindSQL(mSearchString, mHowSearch)) Then
             Return True
         Else
             Return False
         End If
     End Function
     Overloads Function SelectDataTable(ByVal SearchStr As String, ByVal HowSearch As eHowSearchPart) As Boolean
-        If SelectDataTable(kml(SearchStr, HowSearch)) Then
+        If SelectDataTable(FindSQL(SearchStr, HowSearch)) Then
             Return True
         Else
             Return False
         End If
     End Function
-    Private Function kml(ByVal SearchStr As String, ByVal How As eHowSearchPart) As String
+    Private Function FindSQL(ByVal SearchStr As String, ByVal How As eHowSearchPart) As String
         Dim strWhere As String = ""
 
 
