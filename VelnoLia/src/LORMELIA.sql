@@ -32,7 +32,7 @@ CREATE TABLE 회사기초 (NO int IDENTITY(1,1) NOT NULL PRIMARY KEY,회사코�
 CREATE TABLE SR_Sawon (Code int IDENTITY(1,1) NOT NULL PRIMARY KEY,Name nvarchar(50),Gwon nvarchar(50),JikWee nvarchar(50),ToDrName nvarchar(50))
 -- ValraTraDam: ValraTraDAM.DB불러오기's call log (SELECT * FROM ValraTraDam WHERE t_거래처코드=? ORDER BY t_pid DESC, the .Item names it shows).
 CREATE TABLE ValraTraDam (t_pid int IDENTITY(1,1) NOT NULL PRIMARY KEY,t_거래처코드 nvarchar(50),t_거래일자 nvarchar(20),t_연번 nvarchar(20),t_접수번호 nvarchar(50),t_인입회선번호 nvarchar(50),t_인입전화고객명 nvarchar(50),t_대리처 nvarchar(50),t_통화내용 memo,t_MEMO내용 memo,t_특이사항 memo)
--- DRPART: fmQuickRegItem's part list (clsDbDrPartCode.kmm: SELECT TOP 2000 A.PARTCODE,A.PARTNAME FROM DRPART A WHERE ... ORDER BY PARTNAME).
+-- DRPART: fmQuickRegItem's part list (clsDbDrPartCode.FindSQL: SELECT TOP 2000 A.PARTCODE,A.PARTNAME FROM DRPART A WHERE ... ORDER BY PARTNAME).
 CREATE TABLE DRPART (PARTCODE nvarchar(20) NOT NULL PRIMARY KEY,PARTNAME nvarchar(50))
 -- 스마트캐쉬_직원테이블: GitaSuper.LoadID's list of IDs for per-ID settings (select 아이디 from 스마트캐쉬_직원테이블 group by 아이디).
 CREATE TABLE 스마트캐쉬_직원테이블 (아이디 nvarchar(50))

@@ -12,27 +12,27 @@ Public Class clsDbDrPartCode
         End Get
     End Property
     Overloads Function Find(ByVal Code As Integer) As Boolean
-        If Find(kmm(CStr(Code), clsSetInfo.eHowSearchPartCode.FindPartCode)) Then
+        If Find(FindSQL(CStr(Code), clsSetInfo.eHowSearchPartCode.FindPartCode)) Then
             Return True
         Else
             Return False
         End If
     End Function
     Overloads Function Find(ByVal mSearchString As String, ByVal mHowSearch As clsSetInfo.eHowSearchPartCode) As Boolean
-        If Find(kmm(mSearchString, mHowSearch)) Then
+        If Find(FindSQL(mSearchString, mHowSearch)) Then
             Return True
         Else
             Return False
         End If
     End Function
     Overloads Function SelectDataTable(ByVal SearchStr As String, ByVal HowSearch As clsSetInfo.eHowSearchPartCode) As Boolean
-        If SelectDataTable(kmm(SearchStr, HowSearch)) Then
+        If SelectDataTable(FindSQL(SearchStr, HowSearch)) Then
             Return True
         Else
             Return False
         End If
     End Function
-    Private Function kmm(ByVal SearchStr As String, ByVal How As clsSetInfo.eHowSearchPartCode) As String
+    Private Function FindSQL(ByVal SearchStr As String, ByVal How As clsSetInfo.eHowSearchPartCode) As String
         Dim strWhere As String = ""
 
 
