@@ -2,7 +2,7 @@ Public Class clsWaitPrint
 #Region "Members"
 
     '파라메터
-    Dim kin As DataTable
+    Dim mPrintTable As DataTable
 
 #End Region
 
@@ -12,7 +12,7 @@ Public Class clsWaitPrint
 
         ' Keeps the caller's table. PrintWait2MiniPrt reads every row, and row 0 alone supplies
         ' the header values, so the table needs at least one row.
-        kin = dt
+        mPrintTable = dt
 
     End Sub
 
@@ -78,9 +78,9 @@ Public Class clsWaitPrint
 
             '한장씩 찍기	
 
-            tachaDan = kin.Rows(0)("TachaDan")
+            tachaDan = mPrintTable.Rows(0)("TachaDan")
 
-            ' Each pass rebuilds the slip from kin, so both copies show the same lines and totals.
+            ' Each pass rebuilds the slip from mPrintTable, so both copies show the same lines and totals.
             For j = 0 To PrtCount - 1
 
 
@@ -95,7 +95,7 @@ Public Class clsWaitPrint
 
                 ' Title, supplier block and column headings appear only when row 0 is of the
                 ' sales-order kind; row 0 alone decides this.
-                If kin.Rows(0)("KindOfJunpo") = clsSetInfo.eKindOfJunpo.수주전표 Then
+                If mPrintTable.Rows(0)("KindOfJunpo") = clsSetInfo.eKindOfJunpo.수주전표 Then
                     Jungbok = SetInfo.SujuName & "전표"
                     prt.PrintLine_Center(Jungbok, clsMiniPrinter.FontSize.DoubleWIdthHeightSize)
 
@@ -109,13 +109,13 @@ Public Class clsWaitPrint
 
                     '수요처가 우리처가 아닐때만 출력해 줘야징..
 
-                    If kin.Rows(0)("SomaeCode") <> SetInfo.SomaeCode Then
+                    If mPrintTable.Rows(0)("SomaeCode") <> SetInfo.SomaeCode Then
 
                         ''출고처 바와 수요처 바 구분하기
                         prt.DoubleHeightSize()
                         ' The shipper name is printed tall with an arrow after it, only when the
                         ' order's SomaeCode differs from our own.
-                        prt.Print(kin.Rows(0)("ChulgoName"))
+                        prt.Print(mPrintTable.Rows(0)("ChulgoName"))
                         prt.NormalSize()
                         prt.PrintLine("      ====>")
                         prt.LineFeeds(1)
@@ -130,7 +130,7 @@ Public Class clsWaitPrint
                     prt.PrintLine("전화번호 : " & VatUtil.sv공급자대체("VAT_TITLE_TEL", "", "", False, 0).Trim)
                     prt.LineFeeds(1)
 
-                    prt.PrintLine(SetInfo.SujuName & "번호  " & kin.Rows(0)("YYYYMMDDHHMI") & "   " & CStr(kin.Rows(0)("JunpoDate")) & "", 40, 1)
+                    prt.PrintLine(SetInfo.SujuName & "번호  " & mPrintTable.Rows(0)("YYYYMMDDHHMI") & "   " & CStr(mPrintTable.Rows(0)("JunpoDate")) & "", 40, 1)
 
                     prt.PrintHLine()
 
@@ -148,24 +148,24 @@ Public Class clsWaitPrint
 
                 ' Every row is scanned, but only rows of the sales-order kind that share row 0's
                 ' TachaDan are printed.
-                For rowJ = 0 To kin.Rows.Count() - 1 ' 첫번째로우의 내역수(차수별)만큼
+                For rowJ = 0 To mPrintTable.Rows.Count() - 1 ' 첫번째로우의 내역수(차수별)만큼
 
-                    If kin.Rows(rowJ)("TachaDan") = tachaDan AndAlso kin.Rows(rowJ)("KindOfJunpo") = clsSetInfo.eKindOfJunpo.수주전표 Then '해당차수 2건
+                    If mPrintTable.Rows(rowJ)("TachaDan") = tachaDan AndAlso mPrintTable.Rows(rowJ)("KindOfJunpo") = clsSetInfo.eKindOfJunpo.수주전표 Then '해당차수 2건
 
                         '''''''거래 종류
 
-                        If IsDBNull(kin.Rows(rowJ)("KindOfGR")) Then
+                        If IsDBNull(mPrintTable.Rows(rowJ)("KindOfGR")) Then
                             kindOfOut = "ZZ"
 
                         Else
 
                             ' KindOfGR 0 is a sale and 1 a return. A null gives "ZZ", which takes
                             ' the return branch below.
-                            If kin.Rows(rowJ)("KindOfGR") = 0 Then
+                            If mPrintTable.Rows(rowJ)("KindOfGR") = 0 Then
 
                                 kindOfOut = "거래"
 
-                            ElseIf kin.Rows(rowJ)("KindOfGR") = 1 Then
+                            ElseIf mPrintTable.Rows(rowJ)("KindOfGR") = 1 Then
                                 kindOfOut = "반품"
 
                             End If
@@ -175,25 +175,25 @@ Public Class clsWaitPrint
                         If kindOfOut = "거래" Then
                             ' The prefix marks sales and returns on the slip; the return prefix
                             ' has one space after the marker.
-                            SbTmp2 = "거>" & kin.Rows(rowJ)("JepumName")
+                            SbTmp2 = "거>" & mPrintTable.Rows(rowJ)("JepumName")
                         Else
-                            SbTmp2 = "반>" & util.SPACE(1) & kin.Rows(rowJ)("JepumName")
+                            SbTmp2 = "반>" & util.SPACE(1) & mPrintTable.Rows(rowJ)("JepumName")
                         End If
 
 
                         ' Rows on the free unit code show UnitName1; other rows show UnitName only
                         ' when it is not blank.
-                        If kin.Rows(rowJ)("UnitCode") = SetInfo.FreeCode Then
+                        If mPrintTable.Rows(rowJ)("UnitCode") = SetInfo.FreeCode Then
 
-                            If Not IsDBNull(kin.Rows(rowJ)("UnitName1")) Then
-                                SbTmp2 += "/" & kin.Rows(rowJ)("UnitName1")
+                            If Not IsDBNull(mPrintTable.Rows(rowJ)("UnitName1")) Then
+                                SbTmp2 += "/" & mPrintTable.Rows(rowJ)("UnitName1")
                             End If
 
                         Else
-                            If Not IsDBNull(kin.Rows(rowJ)("UnitName")) Then
+                            If Not IsDBNull(mPrintTable.Rows(rowJ)("UnitName")) Then
 
-                                If kin.Rows(rowJ)("UnitName").ToString.Trim <> "" Then
-                                    SbTmp2 += "/" & kin.Rows(rowJ)("UnitName")
+                                If mPrintTable.Rows(rowJ)("UnitName").ToString.Trim <> "" Then
+                                    SbTmp2 += "/" & mPrintTable.Rows(rowJ)("UnitName")
                                 End If
 
                             End If
@@ -202,10 +202,10 @@ Public Class clsWaitPrint
 
                         ' Reset per row so a spec does not carry over to a row without one.
                         SbTmp = ""
-                        If Not IsDBNull(kin.Rows(rowJ)("JepumSpec")) Then
+                        If Not IsDBNull(mPrintTable.Rows(rowJ)("JepumSpec")) Then
 
-                            If kin.Rows(rowJ)("JepumSpec").ToString.Trim <> "" Then
-                                SbTmp = "(" & kin.Rows(rowJ)("JepumSpec") & ")"
+                            If mPrintTable.Rows(rowJ)("JepumSpec").ToString.Trim <> "" Then
+                                SbTmp = "(" & mPrintTable.Rows(rowJ)("JepumSpec") & ")"
 
                             End If
                         End If
@@ -215,10 +215,10 @@ Public Class clsWaitPrint
                         prt.Print(SbTmp2, 32, 0)
                         prt.PrintLine(SbTmp, 8, 1)
 
-                        If Not IsDBNull(kin.Rows(rowJ)("Jaego")) Then
+                        If Not IsDBNull(mPrintTable.Rows(rowJ)("Jaego")) Then
 
-                            If kin.Rows(rowJ)("Jaego").ToString.Trim <> "" Then
-                                prt.Print(CStr(kin.Rows(rowJ)("Jaego")), 15, 0)
+                            If mPrintTable.Rows(rowJ)("Jaego").ToString.Trim <> "" Then
+                                prt.Print(CStr(mPrintTable.Rows(rowJ)("Jaego")), 15, 0)
                             Else
                                 prt.Print(util.SPACE(1), 15, 0)
                             End If
@@ -230,29 +230,29 @@ Public Class clsWaitPrint
 
                         ' The second line of a row holds quantity and unit price, right-aligned
                         ' after the 15-column first field.
-                        prt.Print(NumStr(kin.Rows(rowJ)("JepumSu")), 8, 1)
-                        prt.Print(NumStr(kin.Rows(rowJ)("JepumDanGa")), 6, 1)
-                        totGongGa = totGongGa + kin.Rows(rowJ)("JepumGongGa")
+                        prt.Print(NumStr(mPrintTable.Rows(rowJ)("JepumSu")), 8, 1)
+                        prt.Print(NumStr(mPrintTable.Rows(rowJ)("JepumDanGa")), 6, 1)
+                        totGongGa = totGongGa + mPrintTable.Rows(rowJ)("JepumGongGa")
 
 
                         ' Example: a sale row with amount 1000 and VAT 100 prints 1100. It adds
                         ' 1100 to totVat과세, 100 to totVat면세 and 1000 to totAmt.
                         If kindOfOut = "거래" Then
-                            prt.PrintLine(NumStr(kin.Rows(rowJ)("JepumTotAmount") + kin.Rows(rowJ)("JepumTotVat")), 11, 1)
+                            prt.PrintLine(NumStr(mPrintTable.Rows(rowJ)("JepumTotAmount") + mPrintTable.Rows(rowJ)("JepumTotVat")), 11, 1)
 
-                            totVat과세 = totVat과세 + (kin.Rows(rowJ)("JepumTotAmount") + kin.Rows(rowJ)("JepumTotVat"))
+                            totVat과세 = totVat과세 + (mPrintTable.Rows(rowJ)("JepumTotAmount") + mPrintTable.Rows(rowJ)("JepumTotVat"))
 
-                            totVat면세 = totVat면세 + kin.Rows(rowJ)("JepumTotVat")
-                            totAmt = totAmt + kin.Rows(rowJ)("JepumTotAmount")
+                            totVat면세 = totVat면세 + mPrintTable.Rows(rowJ)("JepumTotVat")
+                            totAmt = totAmt + mPrintTable.Rows(rowJ)("JepumTotAmount")
 
                         Else
 
                             kindOfOut = "반품"
                             ' Return rows print JepumTotAdc and add it to totJaego instead, so a
                             ' row with -500 lowers the final amount by 500.
-                            prt.PrintLine(NumStr(kin.Rows(rowJ)("JepumTotAdc")), 11, 1)
+                            prt.PrintLine(NumStr(mPrintTable.Rows(rowJ)("JepumTotAdc")), 11, 1)
 
-                            totJaego = totJaego + kin.Rows(rowJ)("JepumTotAdc")
+                            totJaego = totJaego + mPrintTable.Rows(rowJ)("JepumTotAdc")
 
 
                         End If
