@@ -1,27 +1,27 @@
 Partial Public Class frmSPACE
   Inherits Form
 
-  Private Sub qta(ByVal a As Object, ByVal b As EventArgs) Handles cb프린터모델.SelectedIndexChanged
+  Private Sub cb프린터모델_SelectedIndexChanged(ByVal a As Object, ByVal b As EventArgs) Handles cb프린터모델.SelectedIndexChanged
     ' is로드완료 is False by default, so changing the printer model shows the message only after is로드완료 has
     ' been set to True.
     If Not is로드완료 Then Exit Sub
     MsgBox(Tx.m_vb_cFeXZg0INjuF)
   End Sub
 
-  Private Sub qtb(ByVal a As Object, ByVal b As EventArgs) Handles ck공통폰트사용.CheckedChanged
+  Private Sub ck공통폰트사용_CheckedChanged(ByVal a As Object, ByVal b As EventArgs) Handles ck공통폰트사용.CheckedChanged
     ' The font box is enabled only while the shared-font box is unchecked, so checking it turns
     ' the font choice off.
     cb폰트.Enabled = ck공통폰트사용.Checked = False
   End Sub
 
-  Private Sub qtc(ByVal a As Object, ByVal b As EventArgs) Handles bt상세설명.Click
+  Private Sub bt상세설명_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt상세설명.Click
     ' Opens the help window on the page that UtilWebService.url_Help returns for 30.
     Dim 설명 As New QNAhelp
     설명.url = UtilWebService.url_Help(30)
     설명.Show()
   End Sub
 
-  Private Sub qtd(ByVal a As Object, ByVal b As EventArgs) Handles bt4등분거래명세표.Click
+  Private Sub bt4등분거래명세표_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt4등분거래명세표.Click
     ' The layout work runs only when Tx.Usefflock returns True.
     If Tx.Usefflock(Tx.m_vb_An9ggHgVnOTS) Then
       Dim msg As String
@@ -51,9 +51,9 @@ Partial Public Class frmSPACE
     End If
   End Sub
 
-  Private Sub qte(ByVal a As Object, ByVal b As EventArgs) Handles bt축산업체용.Click
+  Private Sub bt축산업체용_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt축산업체용.Click
 
-    ' Unlike qtd, this preset exits when Tx.Usefflock returns True.
+    ' Unlike bt4등분거래명세표_Click, this preset exits when Tx.Usefflock returns True.
     If Tx.Usefflock(Tx.m_vb_66YDWZ4Iz1Ot) Then Exit Sub
 
     Dim msg As String

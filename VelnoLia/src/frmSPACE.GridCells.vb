@@ -2,10 +2,10 @@ Partial Public Class frmSPACE
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Passed in pairs to fpUTIL.F폭줄디자인 by F거래그리드설정: qqh with qqd for Fp거래_상호, qqi with qqf for Fp거래_품목,
-    ''' and qqk with qqg for Fp거래_품목48.
+    ''' Passed in pairs to fpUTIL.F폭줄디자인 by F거래그리드설정: c디폴트거래_상호 with cField거래_상호 for Fp거래_상호, c디폴트거래_품목 with cField거래_품목 for Fp거래_품목,
+    ''' and c디폴트거래_품목48 with cField거래_품목48 for Fp거래_품목48.
     ''' </summary>
-    Dim qqd, qqf, qqg, qqh, qqi, qqk As String
+    Dim cField거래_상호, cField거래_품목, cField거래_품목48, c디폴트거래_상호, c디폴트거래_품목, c디폴트거래_품목48 As String
     ''' <summary>
     ''' Filled by F거래그리드설정 with {row, column} Integer pairs that mark label cells: al거래_상호 for the 상호 grid,
     ''' al거래_품목 for the 16-line 품목 grid and al거래_품목48 for the 48-line 품목 grid.
@@ -14,7 +14,7 @@ Partial Public Class frmSPACE
     ''' <summary>
     ''' Cell types that F거래그리드설정 assigns to whole sheets or single cells of the 거래 grids.
     ''' </summary>
-    Dim qre, qrf, qrg As FarPoint.Win.Spread.CellType.TextCellType
+    Dim ct기본, ct세로쓰기, ct줄바꿈 As FarPoint.Win.Spread.CellType.TextCellType
     ''' <summary>
     ''' Is True only while F거래그리드설정 sets ck48라인 and styles the 상호 and 품목 grids, then is reset to False.
     ''' Any code reading it can tell those changes come from this setup.
@@ -262,28 +262,28 @@ Partial Public Class frmSPACE
         rid = New Integer() {49, 5}
         al거래_품목48.Add(rid)
         'DataSection
-        Me.Fp거래_상호.Sheets(0).DefaultStyle.CellType = qrg
+        Me.Fp거래_상호.Sheets(0).DefaultStyle.CellType = ct줄바꿈
         Me.Fp거래_상호.Sheets(0).DefaultStyle.HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.Fp거래_상호.Sheets(0).DefaultStyle.VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
-        Me.Fp거래_품목.Sheets(0).DefaultStyle.CellType = qre
+        Me.Fp거래_품목.Sheets(0).DefaultStyle.CellType = ct기본
         Me.Fp거래_품목.Sheets(0).DefaultStyle.HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.Fp거래_품목.Sheets(0).DefaultStyle.VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
-        Me.Fp거래_품목48.Sheets(0).DefaultStyle.CellType = qre
+        Me.Fp거래_품목48.Sheets(0).DefaultStyle.CellType = ct기본
         Me.Fp거래_품목48.Sheets(0).DefaultStyle.HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.Fp거래_품목48.Sheets(0).DefaultStyle.VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
 
         Me.Fp거래_상호.Sheets(0).Cells(1, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
 
-        ' Rows 2 to 7 of column 16 become right-aligned qre cells. Cell (6, 16) is set after the
-        ' loop, so it ends up as qrg.
+        ' Rows 2 to 7 of column 16 become right-aligned ct기본 cells. Cell (6, 16) is set after the
+        ' loop, so it ends up as ct줄바꿈.
         For i = 2 To 7
             Me.Fp거래_상호.Sheets(0).Cells(i, 16).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-            Me.Fp거래_상호.Sheets(0).Cells(i, 16).CellType = qre
+            Me.Fp거래_상호.Sheets(0).Cells(i, 16).CellType = ct기본
         Next
-        Me.Fp거래_상호.Sheets(0).Cells(6, 16).CellType = qrg
+        Me.Fp거래_상호.Sheets(0).Cells(6, 16).CellType = ct줄바꿈
 
 
-        ' This runs after the qre assignment above, so the 품목 sheet's default cell type ends up as
+        ' This runs after the ct기본 assignment above, so the 품목 sheet's default cell type ends up as
         ' util_Farpoint.TxtCell. The centring from that earlier step stays.
         Me.Fp거래_품목.Sheets(0).DefaultStyle.CellType = util_Farpoint.TxtCell
         Me.Fp거래_품목.Sheets(0).Columns(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
@@ -305,20 +305,20 @@ Partial Public Class frmSPACE
             Me.Fp거래_품목48.Sheets(0).Columns(6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         End If
 
-        ' Only cell (2, 8) of the 상호 sheet gets qrf.
-        Me.Fp거래_상호.Sheets(0).Cells(2, 8).CellType = qrf
-        Me.Fp거래_상호.Sheets(0).Cells(2, 8).CellType = qrf
+        ' Only cell (2, 8) of the 상호 sheet gets ct세로쓰기.
+        Me.Fp거래_상호.Sheets(0).Cells(2, 8).CellType = ct세로쓰기
+        Me.Fp거래_상호.Sheets(0).Cells(2, 8).CellType = ct세로쓰기
         is그리드설정중 = True
         ' When the 폭줄 setting under 보관용 reads 1, the 상호 sheet is not styled here; ck48라인 is
-        ' checked instead. Any other value styles it with qqh and qqd. Either way, this happens
+        ' checked instead. Any other value styles it with c디폴트거래_상호 and cField거래_상호. Either way, this happens
         ' while is그리드설정중 is True.
-        If util.cfg숫자("보관용", "폭줄", "") = 1 Then Me.ck48라인.Checked = True Else fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), qqh, qqd)
-        fpUTIL.F폭줄디자인(Me.Fp거래_품목.Sheets(0), qqi, qqf)
+        If util.cfg숫자("보관용", "폭줄", "") = 1 Then Me.ck48라인.Checked = True Else fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), c디폴트거래_상호, cField거래_상호)
+        fpUTIL.F폭줄디자인(Me.Fp거래_품목.Sheets(0), c디폴트거래_품목, cField거래_품목)
         is그리드설정중 = False
 
         ' The 48-line grid is styled only after is그리드설정중 is back to False. Code reading the flag
         ' therefore sees this call differently from the two above.
-        fpUTIL.F폭줄디자인(Me.Fp거래_품목48.Sheets(0), qqk, qqg)
+        fpUTIL.F폭줄디자인(Me.Fp거래_품목48.Sheets(0), c디폴트거래_품목48, cField거래_품목48)
 
 
         ' Called once for each of the three 거래 spreads, after all cell types and line styling are

@@ -87,9 +87,9 @@ Partial Public Class frmSPACE
         ' values back into the sheets.
         is그리드설정중 = True
         If Me.ck48라인.Checked Then
-            Call fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), qqj, qqe)
+            Call fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), c디폴트거래_상호48, cField거래_상호48)
         Else
-            Call fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), qqh, qqd)
+            Call fpUTIL.F폭줄디자인(Me.Fp거래_상호.Sheets(0), c디폴트거래_상호, cField거래_상호)
         End If
         ' The boxes are refreshed only when the transaction tab is showing. On the other tabs they
         ' keep that tab's values.

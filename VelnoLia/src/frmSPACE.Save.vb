@@ -11,25 +11,25 @@ Partial Public Class frmSPACE
 #Region " 거래명세서 출력물 설정 "
 
     ''' <summary>
-    ''' The five fields qpe to qpi are the third argument to F폭줄디자인 when the tax-invoice sheets are
-    ''' first set up, and they are also what F출력물폭줄값저장 hands to F폭줄저장 for the same five sheets. qpj
-    ''' to qpn are the second argument on that first setup and again when the preset button is
+    ''' The five fields cField세금_책번호 to cField세금_합계금액 are the third argument to F폭줄디자인 when the tax-invoice sheets are
+    ''' first set up, and they are also what F출력물폭줄값저장 hands to F폭줄저장 for the same five sheets. c디폴트세금_책번호
+    ''' to c디폴트세금_합계금액 are the second argument on that first setup and again when the preset button is
     ''' pressed with model index 0 and cfgFS_CD_MENU is not 5.
     ''' </summary>
-    Private qpe As String
-    Private qpf As String
-    Private qpg As String
-    Private qph As String
-    Private qpi As String
-    Private qpj As String
-    Private qpk As String
-    Private qpl As String
-    Private qpm As String
-    Private qpn As String
+    Private cField세금_책번호 As String
+    Private cField세금_상호 As String
+    Private cField세금_작성일 As String
+    Private cField세금_품목 As String
+    Private cField세금_합계금액 As String
+    Private c디폴트세금_책번호 As String
+    Private c디폴트세금_상호 As String
+    Private c디폴트세금_작성일 As String
+    Private c디폴트세금_품목 As String
+    Private c디폴트세금_합계금액 As String
 
     ''' <summary>
     ''' qpt to qpx are read only by the preset button, with model index 0, when cfgFS_CD_MENU is 5.
-    ''' They go to the five tax-invoice sheets in the same order as qpj to qpn.
+    ''' They go to the five tax-invoice sheets in the same order as c디폴트세금_책번호 to c디폴트세금_합계금액.
     ''' </summary>
     Private qpt As String
     Private qpu As String
@@ -38,18 +38,18 @@ Partial Public Class frmSPACE
     Private qpx As String
 
     ''' <summary>
-    ''' For Fp거래_상호, saving writes to qqe when ck48라인 is checked and to qqd otherwise, and the
-    ''' preset button reads qqj or qqh in the same way. qqf and qqg are the save targets for the two
-    ''' item sheets, and qqi and qqk are their presets. qqn and qqo replace qqh and qqi only when
+    ''' For Fp거래_상호, saving writes to cField거래_상호48 when ck48라인 is checked and to cField거래_상호 otherwise, and the
+    ''' preset button reads c디폴트거래_상호48 or c디폴트거래_상호 in the same way. cField거래_품목 and cField거래_품목48 are the save targets for the two
+    ''' item sheets, and c디폴트거래_품목 and c디폴트거래_품목48 are their presets. qqn and qqo replace c디폴트거래_상호 and c디폴트거래_품목 only when
     ''' cfg숫자 returns 1.
     ''' </summary>
-    Private qqe As String
-    Private qqj As String
+    Private cField거래_상호48 As String
+    Private c디폴트거래_상호48 As String
     ''' <summary>
-    ''' qqu is set from cfgJPR_EA in F출력물화면관련변수호출회계전표 and is the second layout argument for Fp회계전표.
-    ''' qqt is its third argument and also the save target.
+    ''' c디폴트회계전표 is set from cfgJPR_EA in F출력물화면관련변수호출회계전표 and is the second layout argument for Fp회계전표.
+    ''' cField회계전표 is its third argument and also the save target.
     ''' </summary>
-    Private qqn, qqo, qqt, qqu As String
+    Private qqn, qqo, cField회계전표, c디폴트회계전표 As String
     ''' <summary>
     ''' Row 2, columns 5 to 26 of Fp세금_작성일 get this font back after the preset button resets that
     ''' sheet's default font.
@@ -61,22 +61,22 @@ Partial Public Class frmSPACE
     ''' 7 and 9 for the two item sheets, 10 for the voucher, and 11 and 12 for the left-margin
     ''' numbers. Row 0 is never read here, because index 0 takes the field-based branch.
     ''' </summary>
-    Private qrj(,) As String
+    Private a모델별폭줄(,) As String
 
 #End Region
 
 #Region " 폭줄화면 - 초기 설정 "
 
     ''' <summary>
-    ''' qre, qrf and qrg must already hold cell-type instances before this runs, since their
+    ''' ct기본, ct세로쓰기 and ct줄바꿈 must already hold cell-type instances before this runs, since their
     ''' properties are set and they are assigned to the sheets.
     ''' </summary>
     Private Sub F출력물화면관련변수호출()
         Dim I As Integer
 
-        qrf.TextOrientation = FarPoint.Win.TextOrientation.TextTopDown
-        qrg.WordWrap = True
-        qrg.Multiline = True
+        ct세로쓰기.TextOrientation = FarPoint.Win.TextOrientation.TextTopDown
+        ct줄바꿈.WordWrap = True
+        ct줄바꿈.Multiline = True
 
         al세금_책번호 = New ArrayList
         al세금_상호 = New ArrayList
@@ -156,37 +156,37 @@ Partial Public Class frmSPACE
         '-------------------------------------------------
         '폭줄디자인을 위한 셀타입 및 스타일 출력물에 사전설정
         '-------------------------------------------------
-        Fp세금_책번호.Sheets(0).DefaultStyle.CellType = qre
+        Fp세금_책번호.Sheets(0).DefaultStyle.CellType = ct기본
         ' These defaults cover the whole sheet; the cell-level cell types and alignments set
         ' further down apply on top of them.
         Fp세금_책번호.Sheets(0).DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp세금_책번호.Sheets(0).DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
-        Fp세금_상호.Sheets(0).DefaultStyle.CellType = qrg
+        Fp세금_상호.Sheets(0).DefaultStyle.CellType = ct줄바꿈
         Fp세금_상호.Sheets(0).DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp세금_상호.Sheets(0).DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
-        Fp세금_작성일.Sheets(0).DefaultStyle.CellType = qre
+        Fp세금_작성일.Sheets(0).DefaultStyle.CellType = ct기본
         Fp세금_작성일.Sheets(0).DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp세금_작성일.Sheets(0).DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
-        Fp세금_품목.Sheets(0).DefaultStyle.CellType = qre
+        Fp세금_품목.Sheets(0).DefaultStyle.CellType = ct기본
         Fp세금_품목.Sheets(0).DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp세금_품목.Sheets(0).DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
-        Fp세금_합계금액.Sheets(0).DefaultStyle.CellType = qre
+        Fp세금_합계금액.Sheets(0).DefaultStyle.CellType = ct기본
         Fp세금_합계금액.Sheets(0).DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp세금_합계금액.Sheets(0).DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
 
         ' Only cells (1,1) and (1,8) of Fp세금_상호 show vertical top-down text; the rest keep the
-        ' wrapping qrg type.
-        Fp세금_상호.Sheets(0).Cells(1, 1).CellType = qrf
-        Fp세금_상호.Sheets(0).Cells(1, 8).CellType = qrf
+        ' wrapping ct줄바꿈 type.
+        Fp세금_상호.Sheets(0).Cells(1, 1).CellType = ct세로쓰기
+        Fp세금_상호.Sheets(0).Cells(1, 8).CellType = ct세로쓰기
 
 
         '메모TEXT박스는 라벨처럼 열의 넓이에 따라서 자동으로 사이즈 조절되니까
-        Fp세금_작성일.Sheets(0).Cells(1, 27).CellType = qrg
+        Fp세금_작성일.Sheets(0).Cells(1, 27).CellType = ct줄바꿈
 
         ' Cells(r1, c1, r2, c2) covers rows 1 to 4. Columns 3–4 and 9 are left-aligned, and
         ' columns 5–8 are right-aligned.
@@ -198,11 +198,11 @@ Partial Public Class frmSPACE
 
         ' The flag stays raised for all five layout calls and drops only after the last one.
         is그리드설정중 = True
-        F폭줄디자인(Fp세금_책번호.Sheets(0), qpj, qpe)
-        F폭줄디자인(Fp세금_상호.Sheets(0), qpk, qpf)
-        F폭줄디자인(Fp세금_작성일.Sheets(0), qpl, qpg)
-        F폭줄디자인(Fp세금_품목.Sheets(0), qpm, qph)
-        F폭줄디자인(Fp세금_합계금액.Sheets(0), qpn, qpi)
+        F폭줄디자인(Fp세금_책번호.Sheets(0), c디폴트세금_책번호, cField세금_책번호)
+        F폭줄디자인(Fp세금_상호.Sheets(0), c디폴트세금_상호, cField세금_상호)
+        F폭줄디자인(Fp세금_작성일.Sheets(0), c디폴트세금_작성일, cField세금_작성일)
+        F폭줄디자인(Fp세금_품목.Sheets(0), c디폴트세금_품목, cField세금_품목)
+        F폭줄디자인(Fp세금_합계금액.Sheets(0), c디폴트세금_합계금액, cField세금_합계금액)
         is그리드설정중 = False
 
         '키입력방지
@@ -221,7 +221,7 @@ Partial Public Class frmSPACE
     ''' layout goes onto the shorter sheet.
     ''' </summary>
     Private Sub F출력물화면관련변수호출회계전표()
-        Fp회계전표.Sheets(0).DefaultStyle.CellType = qre
+        Fp회계전표.Sheets(0).DefaultStyle.CellType = ct기본
         Fp회계전표.Sheets(0).DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp회계전표.Sheets(0).DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
@@ -229,14 +229,14 @@ Partial Public Class frmSPACE
         Fp회계전표.Sheets(0).Cells(5, 5, 22, 5).HorizontalAlignment = CellHorizontalAlignment.Left
 
         If cfgJPR_EA = 0 Then
-            qqu = "1362880"
+            c디폴트회계전표 = "1362880"
         Else
-            qqu = "1363100"
+            c디폴트회계전표 = "1363100"
             Fp회계전표.Sheets(0).RemoveRows(15, 8)
         End If
 
         is그리드설정중 = True
-        F폭줄디자인(Fp회계전표.Sheets(0), qqu, qqt)
+        F폭줄디자인(Fp회계전표.Sheets(0), c디폴트회계전표, cField회계전표)
         is그리드설정중 = False
 
         F스프레드콘트롤키무력화(Fp회계전표)
@@ -258,21 +258,21 @@ Partial Public Class frmSPACE
         '-------------------------------------------------
         '거래_상호 및 작성일 폭줄값 저장 
         '-------------------------------------------------
-        F폭줄저장(Fp세금_책번호.Sheets(0), qpe)
-        F폭줄저장(Fp세금_상호.Sheets(0), qpf)
-        F폭줄저장(Fp세금_작성일.Sheets(0), qpg)
-        F폭줄저장(Fp세금_품목.Sheets(0), qph)
-        F폭줄저장(Fp세금_합계금액.Sheets(0), qpi)
+        F폭줄저장(Fp세금_책번호.Sheets(0), cField세금_책번호)
+        F폭줄저장(Fp세금_상호.Sheets(0), cField세금_상호)
+        F폭줄저장(Fp세금_작성일.Sheets(0), cField세금_작성일)
+        F폭줄저장(Fp세금_품목.Sheets(0), cField세금_품목)
+        F폭줄저장(Fp세금_합계금액.Sheets(0), cField세금_합계금액)
 
         If ck48라인.Checked = True Then
-            F폭줄저장(Fp거래_상호.Sheets(0), qqe)
+            F폭줄저장(Fp거래_상호.Sheets(0), cField거래_상호48)
         Else
-            F폭줄저장(Fp거래_상호.Sheets(0), qqd)
+            F폭줄저장(Fp거래_상호.Sheets(0), cField거래_상호)
         End If
 
-        F폭줄저장(Fp거래_품목.Sheets(0), qqf)
-        F폭줄저장(Fp거래_품목48.Sheets(0), qqg)
-        F폭줄저장(Fp회계전표.Sheets(0), qqt)
+        F폭줄저장(Fp거래_품목.Sheets(0), cField거래_품목)
+        F폭줄저장(Fp거래_품목48.Sheets(0), cField거래_품목48)
+        F폭줄저장(Fp회계전표.Sheets(0), cField회계전표)
 
 
     End Sub
@@ -329,7 +329,7 @@ Partial Public Class frmSPACE
         End If
 
         Dim n As Integer
-        ' Index 0 takes layouts from this form's fields; any other index reads that row of qrj.
+        ' Index 0 takes layouts from this form's fields; any other index reads that row of a모델별폭줄.
         n = cb프린터모델.SelectedIndex
 
         If n = 0 Then
@@ -342,13 +342,13 @@ Partial Public Class frmSPACE
                         F폭줄디자인(Fp거래_품목.Sheets(0), qqo, "")
                     Else
                         If ck48라인.Checked = True Then
-                            F폭줄디자인(Fp거래_상호.Sheets(0), qqj, "")
+                            F폭줄디자인(Fp거래_상호.Sheets(0), c디폴트거래_상호48, "")
                         Else
-                            F폭줄디자인(Fp거래_상호.Sheets(0), qqh, "")
+                            F폭줄디자인(Fp거래_상호.Sheets(0), c디폴트거래_상호, "")
                         End If
 
-                        F폭줄디자인(Fp거래_품목.Sheets(0), qqi, "")
-                        F폭줄디자인(Fp거래_품목48.Sheets(0), qqk, "")
+                        F폭줄디자인(Fp거래_품목.Sheets(0), c디폴트거래_품목, "")
+                        F폭줄디자인(Fp거래_품목48.Sheets(0), c디폴트거래_품목48, "")
                     End If
 
                     ' On tab 0 with model index 0, both stored trade-statement offsets and
@@ -367,57 +367,57 @@ Partial Public Class frmSPACE
                         F폭줄디자인(Fp세금_품목.Sheets(0), qpw, "")
                         F폭줄디자인(Fp세금_합계금액.Sheets(0), qpx, "")
                     Else
-                        F폭줄디자인(Fp세금_책번호.Sheets(0), qpj, "")
-                        F폭줄디자인(Fp세금_상호.Sheets(0), qpk, "")
-                        F폭줄디자인(Fp세금_작성일.Sheets(0), qpl, "")
-                        F폭줄디자인(Fp세금_품목.Sheets(0), qpm, "")
-                        F폭줄디자인(Fp세금_합계금액.Sheets(0), qpn, "")
+                        F폭줄디자인(Fp세금_책번호.Sheets(0), c디폴트세금_책번호, "")
+                        F폭줄디자인(Fp세금_상호.Sheets(0), c디폴트세금_상호, "")
+                        F폭줄디자인(Fp세금_작성일.Sheets(0), c디폴트세금_작성일, "")
+                        F폭줄디자인(Fp세금_품목.Sheets(0), c디폴트세금_품목, "")
+                        F폭줄디자인(Fp세금_합계금액.Sheets(0), c디폴트세금_합계금액, "")
                     End If
 
 
                 Case 2
-                    F폭줄디자인(Fp회계전표.Sheets(0), qqu, "")
+                    F폭줄디자인(Fp회계전표.Sheets(0), c디폴트회계전표, "")
             End Select
 
-            ' Skips the qrj lookup but still runs the font reset at END_.
+            ' Skips the a모델별폭줄 lookup but still runs the font reset at END_.
             GoTo END_
         End If
 
-        ' Same value as n. It chooses the qrj row, so model index 3 reads qrj(3, 1) through qrj(3,
+        ' Same value as n. It chooses the a모델별폭줄 row, so model index 3 reads a모델별폭줄(3, 1) through a모델별폭줄(3,
         ' 12).
         Dim iRow As Integer = cb프린터모델.SelectedIndex
 
         Select Case TabControl1.SelectedIndex
             Case 0
                 If ck48라인.Checked = True Then
-                    F폭줄디자인(Fp거래_상호.Sheets(0), qrj(iRow, 8), "")
+                    F폭줄디자인(Fp거래_상호.Sheets(0), a모델별폭줄(iRow, 8), "")
                 Else
-                    F폭줄디자인(Fp거래_상호.Sheets(0), qrj(iRow, 6), "")
+                    F폭줄디자인(Fp거래_상호.Sheets(0), a모델별폭줄(iRow, 6), "")
                 End If
 
-                F폭줄디자인(Fp거래_품목.Sheets(0), qrj(iRow, 7), "")
-                F폭줄디자인(Fp거래_품목48.Sheets(0), qrj(iRow, 9), "")
+                F폭줄디자인(Fp거래_품목.Sheets(0), a모델별폭줄(iRow, 7), "")
+                F폭줄디자인(Fp거래_품목48.Sheets(0), a모델별폭줄(iRow, 9), "")
 
-                ' The text from qrj column 11 goes through drVAL and then CInt, and the result is
+                ' The text from a모델별폭줄 column 11 goes through drVAL and then CInt, and the result is
                 ' both kept in cfgGPR_LEFT and stored under the key "거래명세서_1".
-                cfgGPR_LEFT = CInt(drVAL(qrj(iRow, 11), True))
+                cfgGPR_LEFT = CInt(drVAL(a모델별폭줄(iRow, 11), True))
                 Cfg("거래명세서_1", cfgGPR_LEFT)
 
 
             Case 1
-                F폭줄디자인(Fp세금_책번호.Sheets(0), qrj(iRow, 1), "")
-                F폭줄디자인(Fp세금_상호.Sheets(0), qrj(iRow, 2), "")
-                F폭줄디자인(Fp세금_작성일.Sheets(0), qrj(iRow, 3), "")
-                F폭줄디자인(Fp세금_품목.Sheets(0), qrj(iRow, 4), "")
-                F폭줄디자인(Fp세금_합계금액.Sheets(0), qrj(iRow, 5), "")
+                F폭줄디자인(Fp세금_책번호.Sheets(0), a모델별폭줄(iRow, 1), "")
+                F폭줄디자인(Fp세금_상호.Sheets(0), a모델별폭줄(iRow, 2), "")
+                F폭줄디자인(Fp세금_작성일.Sheets(0), a모델별폭줄(iRow, 3), "")
+                F폭줄디자인(Fp세금_품목.Sheets(0), a모델별폭줄(iRow, 4), "")
+                F폭줄디자인(Fp세금_합계금액.Sheets(0), a모델별폭줄(iRow, 5), "")
 
                 ' The tax-invoice margin comes from column 12 and is stored under "계산서출력물". The
                 ' voucher tab sets no margin.
-                cfgSPR_LEFT = CInt(drVAL(qrj(iRow, 12), True))
+                cfgSPR_LEFT = CInt(drVAL(a모델별폭줄(iRow, 12), True))
                 Cfg("계산서출력물", cfgSPR_LEFT)
 
             Case 2
-                F폭줄디자인(Fp회계전표.Sheets(0), qrj(iRow, 10), "")
+                F폭줄디자인(Fp회계전표.Sheets(0), a모델별폭줄(iRow, 10), "")
         End Select
 
 ' Every branch reaches this point. Val("12") gives 12 and style 0 is FontStyle.Regular, so each

@@ -19,9 +19,9 @@ Partial Public Class frmSPACE
     ''' Sets up the three 거래 grids (F거래그리드설정), with the cell types F거래그리드설정 and the later setups hand out.
     ''' </summary>
     Private Sub F거래인쇄설정()
-        If qre Is Nothing Then qre = New FarPoint.Win.Spread.CellType.TextCellType
-        If qrf Is Nothing Then qrf = New FarPoint.Win.Spread.CellType.TextCellType
-        If qrg Is Nothing Then qrg = New FarPoint.Win.Spread.CellType.TextCellType
+        If ct기본 Is Nothing Then ct기본 = New FarPoint.Win.Spread.CellType.TextCellType
+        If ct세로쓰기 Is Nothing Then ct세로쓰기 = New FarPoint.Win.Spread.CellType.TextCellType
+        If ct줄바꿈 Is Nothing Then ct줄바꿈 = New FarPoint.Win.Spread.CellType.TextCellType
         F거래그리드설정()
     End Sub
 
