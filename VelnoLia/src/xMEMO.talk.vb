@@ -103,7 +103,7 @@ Partial Public Class xMEMO_talk
     ''' </summary>
     Private aumq As Boolean
     Private aumr As Boolean
-    Private aums, aumt, aumu, aumv, aumw, aumx As Boolean
+    Private aums, aumt, aumu, aumv, is참여종료, aumx As Boolean
     Private aumy, aumz, auna As Boolean
     Private aunb As Integer
     Private aunc As Long
@@ -114,24 +114,24 @@ Partial Public Class xMEMO_talk
     ''' </summary>
     Private aune() As Byte
     Private aunf As Image
-    Private aung() As Byte
+    Private b첨부그림() As Byte
     Private aunh As String
-    Private auni As Integer
+    Private n최신글번호 As Integer
     ''' <summary>
     ''' DataTable fields stay Nothing until filled, so code reading them must check for Nothing
     ''' first.
     ''' </summary>
     Private dt메모 As DataTable
-    Private aunk, s수신자명단, aunm, aunn As String
+    Private aunk, s수신자명단, s올린파일명, aunn As String
     Private auno, aunp, aunq, aunr As String
     Private auns, aunt As DataTable
     Private s직전덧글 As String
     Private s직전덧글읽은사람 As String
-    Private aunw As Integer
-    Private aunx, auny, aunz As String
+    Private n직전덧글번호 As Integer
+    Private s최신글작성자, auny, aunz As String
     Private a사번목록() As String
     Private a사번색상() As System.Drawing.Color
-    Private auoc, auod, auoe, auof As Boolean
+    Private auoc, auod, is덧글로드중, auof As Boolean
     ''' <summary>
     ''' A Thread instance can be started only once, so rerunning the work needs a new Thread stored
     ''' here. Code on that thread must marshal to the UI thread before touching controls.

@@ -19,7 +19,7 @@ Partial Public Class xMEMO_talk
 	'=============================================================================================================
 	'=============================================================================================================
 	Private Sub xM덧글_talk로드(ByVal 이번새로고침에처리 As Boolean)
-		auoe = True
+		is덧글로드중 = True
 		Dim conn As New OleDb.OleDbConnection(config.ConnStr)
 		'***************************************************************************************************
 		Dim cmdtext As String = "select * from TBLMemo_talk where groupkey=" & autokey & "" & autokey & " order by pdate" : Dim Ad As New OleDb.OleDbDataAdapter(cmdtext, conn)
@@ -34,7 +34,7 @@ Partial Public Class xMEMO_talk
 		Catch ex As Exception
 			F에러리포트("xM덧_talk로드 들어가기(789789) " & ex.Message, "", False)
 			' Clearing the busy flag on failure lets the next tick retry the load.
-			auoe = False
+			is덧글로드중 = False
 			Exit Sub
 		Finally : conn.Close()
 		End Try
@@ -44,7 +44,7 @@ Partial Public Class xMEMO_talk
 		Dim 새글있음 As Boolean : Dim 참여중 As Boolean : Dim 최하단보는중 As Boolean : Dim 스크롤위치 As Boolean
 
 		Dim 수신자목록 As String = "" : Dim 읽은사람 As String = "" : Dim 앞단전체문자들 As String = "" : Dim 앞단전체메모 As String = ""
-		s직전덧글 = "" : s직전덧글읽은사람 = "" : aunw = 0 : aunx = "" : auny = "" : aunz = "" : aunq = ""
+		s직전덧글 = "" : s직전덧글읽은사람 = "" : n직전덧글번호 = 0 : s최신글작성자 = "" : auny = "" : aunz = "" : aunq = ""
 		Dim 전건일자 As String = "" : Dim 읽은사람표시 As String = "" : Dim 팝업문자 As String = ""
 		auns.Clear()
 		For i As Integer = 0 To aunt.Rows.Count - 1
@@ -64,8 +64,8 @@ Partial Public Class xMEMO_talk
 						덧글행추가(aunt.Rows(i), "", 전건일자 & "" & YOIL(CTOD(전건일자), False) & "", 읽은사람표시)
 						앞단전체문자들 &= 전건일자
 					End If
-					' After the loop, aunx and auny hold the newest drawn post's values.
-					aunx = CStr(.Item(""))
+					' After the loop, s최신글작성자 and auny hold the newest drawn post's values.
+					s최신글작성자 = CStr(.Item(""))
 					auny = CStr(.Item(""))
 					앞단전체문자들 &= .Item("") & .Item("") & .Item("") & 읽은사람표시
 					앞단전체메모 &= .Item("") & .Item("") & .Item("")
@@ -75,7 +75,7 @@ Partial Public Class xMEMO_talk
 					If .Item("") = config.xID Then
 						s직전덧글 = STRT(CStr(.Item("")), "", "")
 						s직전덧글읽은사람 = 읽은사람
-						aunw = CInt(.Item(""))
+						n직전덧글번호 = CInt(.Item(""))
 					Else
 						팝업문자 = "" & .Item("") & "" & .Item("")
 						' Comparing first avoids reassigning the label text on every refresh.
@@ -96,8 +96,8 @@ Partial Public Class xMEMO_talk
 						End If
 					End If
 				End If
-				If .Item("") > auni Then
-					auni = CInt(.Item(""))
+				If .Item("") > n최신글번호 Then
+					n최신글번호 = CInt(.Item(""))
 					If auoc Then
 						' The first six characters are compared against two command prefixes.
 						Dim 명령 As String = drLEFT(CStr(.Item("")), 6)
@@ -108,8 +108,8 @@ Partial Public Class xMEMO_talk
 						End If
 					End If
 				End If
-				If aunx <> "" Then
-					aunq = aund & "" & aunx & "" & SUBS(CStr(.Item("")), 12, 5) & "" & SUBS(CStr(.Item("")), 1, 10) & "" & YOIL(CTOD(SUBS(CStr(.Item("")), 1, 10)), False) & ""
+				If s최신글작성자 <> "" Then
+					aunq = aund & "" & s최신글작성자 & "" & SUBS(CStr(.Item("")), 12, 5) & "" & SUBS(CStr(.Item("")), 1, 10) & "" & YOIL(CTOD(SUBS(CStr(.Item("")), 1, 10)), False) & ""
 				End If
 			End With
 		Next
@@ -121,10 +121,10 @@ Partial Public Class xMEMO_talk
 		If 둘째명령 Then
 			사용자색상로딩()
 		End If
-		' When the user no longer takes part, aumw makes the one-second timer close the form, and
+		' When the user no longer takes part, is참여종료 makes the one-second timer close the form, and
 		' nothing else is flagged.
 		If Not 참여중 Then
-			aumw = True
+			is참여종료 = True
 			Exit Sub
 		End If
 		If 앞단전체메모 <> auno AndAlso aunz <> "" Then
@@ -140,7 +140,7 @@ Partial Public Class xMEMO_talk
 			' is kept.
 			스크롤상태확인(최하단보는중, 스크롤위치)
 			If auoc AndAlso Not 최하단보는중 Then
-				If aunx <> config.xID AndAlso 앞단전체메모 <> auno Then
+				If s최신글작성자 <> config.xID AndAlso 앞단전체메모 <> auno Then
 					aumt = True
 				End If
 				aumu = True
@@ -187,17 +187,17 @@ Partial Public Class xMEMO_talk
 				Text = aunq
 			End If
 		End If
-		auoe = False
+		is덧글로드중 = False
 	End Sub
 	'=============================================================================================================
 	Private Sub tm덧글갱신_Tick(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles tm덧글갱신.Tick
 		' Refreshing is skipped entirely in power-save mode.
 		If config.x절전모드 Then Exit Sub
 		'***************************************************************************************************
-		If auoe = False Then
+		If is덧글로드중 = False Then
 			' The flag is set before the thread starts so a later tick cannot start a second load
 			' while this one runs.
-			auoe = True
+			is덧글로드중 = True
 			th덧글로드 = New Thread(AddressOf xM덧글_talk로드)
 			th덧글로드.Start(True)
 			Exit Sub
@@ -226,9 +226,9 @@ Partial Public Class xMEMO_talk
 		Dim 사진 As Image = Nothing
 		Dim 작은사진바이트 As Byte()
 		Try
-			' Builds a 77x60 JPEG thumbnail. Any failure, including aung being Nothing, leaves the
+			' Builds a 77x60 JPEG thumbnail. Any failure, including b첨부그림 being Nothing, leaves the
 			' thumbnail bytes Nothing and the post still proceeds.
-			Using ms As New MemoryStream(aung, 0, aung.Length)
+			Using ms As New MemoryStream(b첨부그림, 0, b첨부그림.Length)
 				사진 = Image.FromStream(ms, True)
 				사진 = XMEMO.ResizeImage(사진, New Size(77, 60), False)
 			End Using
@@ -255,12 +255,12 @@ Partial Public Class xMEMO_talk
 			cmd.Parameters("").Value = autokey
 			cmd.CommandText = ""
 			cmd.Parameters.Add("", OleDb.OleDbType.VarBinary)
-			cmd.Parameters("").Value = aung
+			cmd.Parameters("").Value = b첨부그림
 			cmd.Parameters.Add("", OleDb.OleDbType.VarBinary)
 			cmd.Parameters("").Value = 작은사진바이트
 			' For this XDB value with no picture, both binary parameters get a one-byte array
 			' instead of Nothing.
-			If config.XDB = "" AndAlso aung Is Nothing Then
+			If config.XDB = "" AndAlso b첨부그림 Is Nothing Then
 				Dim 빈바이트(0) As Byte
 				빈바이트(0) = CByte("")
 				cmd.Parameters("").Value = 빈바이트
@@ -325,7 +325,7 @@ Partial Public Class xMEMO_talk
 			Process.Start("", aunh)
 			aunh = ""
 		End If
-		If aumw Then
+		If is참여종료 Then
 			Close()
 		End If
 		' Stop then Start restarts the interval from now.

@@ -41,11 +41,11 @@ Partial Public Class xMEMO_talk
             End If
 
             ctm덧글_직전덧글삭제2.Visible = False
-            ' With no own comment (aunw = 0), both delete items are disabled and the caption says
+            ' With no own comment (n직전덧글번호 = 0), both delete items are disabled and the caption says
             ' there is nothing to delete.
-            ctm덧글_직전덧글삭제.Enabled = aunw > 0
+            ctm덧글_직전덧글삭제.Enabled = n직전덧글번호 > 0
             ctm덧글_직전덧글삭제2.Enabled = ctm덧글_직전덧글삭제.Enabled
-            If aunw > 0 Then
+            If n직전덧글번호 > 0 Then
                 ctm덧글_직전덧글삭제2.Visible = True
                 ctm덧글_직전덧글삭제.Text = "삭제:"
                 ctm덧글_직전덧글삭제2.Text = util.drLEFT(s직전덧글, 20)
@@ -201,7 +201,7 @@ Partial Public Class xMEMO_talk
             aumr = False
             Dim t = util.cfgRead("창열림소리Y", "", "")
             If t = "Y" Then
-                Dim f As New clsTaskBarObj("", aunx, auny, 10000, Me)
+                Dim f As New clsTaskBarObj("", s최신글작성자, auny, 10000, Me)
             End If
         End If
 
@@ -261,7 +261,7 @@ Partial Public Class xMEMO_talk
     End Sub
 
     Private Sub 파일올리기실행(a As String)
-        aunm = Path.GetFileName(a)
+        s올린파일명 = Path.GetFileName(a)
         Dim o As FileStream
         Dim r As StreamReader
 
@@ -270,12 +270,12 @@ Partial Public Class xMEMO_talk
             ' it while it is loaded.
             o = New FileStream(a, FileMode.Open, FileAccess.Read, FileShare.Read)
             r = New StreamReader(o)
-            ReDim aung(0 To o.Length - 1)
-            o.Read(aung, 0, o.Length)
+            ReDim b첨부그림(0 To o.Length - 1)
+            o.Read(b첨부그림, 0, o.Length)
             ' F수정 is called with the notice text and the file name only after the whole file is
-            ' in aung. Any failure while opening or reading jumps to the Catch block, which clears
+            ' in b첨부그림. Any failure while opening or reading jumps to the Catch block, which clears
             ' the input and resets the cursor.
-            F수정("빈 파일명을 입력하고 전송하세요.:" & aunm, True)
+            F수정("빈 파일명을 입력하고 전송하세요.:" & s올린파일명, True)
             tb발신문자.Text = ""
         Catch ex As Exception
             tb발신문자.Text = ""
@@ -337,9 +337,9 @@ Partial Public Class xMEMO_talk
 
         Dim OleCom As OleDb.OleDbCommand = OleCon.CreateCommand
 
-        ' Deletes by the numeric key aunw. xM덧글_talk로드(False) then runs so the menu state and the view
+        ' Deletes by the numeric key n직전덧글번호. xM덧글_talk로드(False) then runs so the menu state and the view
         ' reflect the deletion.
-        OleCom.CommandText = "delete from xmemo_talk where key값 = " & aunw
+        OleCom.CommandText = "delete from xmemo_talk where key값 = " & n직전덧글번호
         OleCom.ExecuteNonQuery()
 
         Finally
