@@ -363,7 +363,7 @@ Partial Public Class frmPRINT
     ''' After loading, negatives are coloured only when is음수적색표시 is True and the stored "음수적색표시"
     ''' setting is 0. Row heights are then adjusted if that item is checked.
     ''' </summary>
-    Private Sub qlf(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F로딩후처리(ByVal sender As Object, ByVal e As System.EventArgs)
         If is음수적색표시 = True Then
             If util.cfg숫자("설정", "음수적색표시", "") = 0 Then
                 F음수적색표시()
