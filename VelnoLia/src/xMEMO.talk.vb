@@ -102,9 +102,9 @@ Partial Public Class xMEMO_talk
     ''' Booleans declared together on one line all start False until assigned.
     ''' </summary>
     Private aumq As Boolean
-    Private aumr As Boolean
-    Private aums, aumt, aumu, aumv, is참여종료, aumx As Boolean
-    Private aumy, aumz, auna As Boolean
+    Private is창열림음요청 As Boolean
+    Private is창열림출력요청, is팝업표시요청, is팝업확인요청, is팝업확인대기, is참여종료, is본문행작성요청 As Boolean
+    Private is창깜빡임요청, is마지막행이동요청, is입력지우기요청 As Boolean
     Private aunb As Integer
     Private aunc As Long
     Private aund As String

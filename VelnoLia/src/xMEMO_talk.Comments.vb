@@ -116,7 +116,7 @@ Partial Public Class xMEMO_talk
 		'***************************************************************************************************
 		If 첫째명령 Then
 			XMEMO_LIST로딩(False)
-			aumy = True
+			is창깜빡임요청 = True
 		End If
 		If 둘째명령 Then
 			사용자색상로딩()
@@ -132,7 +132,7 @@ Partial Public Class xMEMO_talk
 			' example, old 120 characters and new 150 give the last 30.
 			Dim 추가메모 As String = drRIGHT(앞단전체메모, 앞단전체메모.Length - auno.Length)
 			If drAT("", 추가메모, False) > 0 Then
-				aums = True
+				is창열림출력요청 = True
 			End If
 		End If
 		If 앞단전체메모 <> auno Or 앞단전체문자들 <> aunp Then
@@ -141,9 +141,9 @@ Partial Public Class xMEMO_talk
 			스크롤상태확인(최하단보는중, 스크롤위치)
 			If auoc AndAlso Not 최하단보는중 Then
 				If s최신글작성자 <> config.xID AndAlso 앞단전체메모 <> auno Then
-					aumt = True
+					is팝업표시요청 = True
 				End If
-				aumu = True
+				is팝업확인요청 = True
 				스크롤대기 = True
 			End If
 		End If
@@ -164,14 +164,14 @@ Partial Public Class xMEMO_talk
 		End If
 		' Redraw flags are raised only when no scroll is pending.
 		If 화면변경 AndAlso Not 스크롤대기 Then
-			aumx = True
-			aumz = True
+			is본문행작성요청 = True
+			is마지막행이동요청 = True
 		End If
 		If 새글있음 Then
-			' aumq is also passed to F읽음기록. When it is False, new posts set aumy and aumr.
+			' aumq is also passed to F읽음기록. When it is False, new posts set is창깜빡임요청 and is창열림음요청.
 			If Not aumq Then
-				aumy = True
-				aumr = True
+				is창깜빡임요청 = True
+				is창열림음요청 = True
 			End If
 			If tb발신문자.InvokeRequired Then
 				tb발신문자.BeginInvoke(New MethodInvoker(Sub() tb발신문자.Focus()))
@@ -271,7 +271,7 @@ Partial Public Class xMEMO_talk
 			' Reloads synchronously after commit so the new post shows before True is returned.
 			If th덧글로드 IsNot Nothing AndAlso th덧글로드.IsAlive Then th덧글로드.Join()
 			xM덧글_talk로드(False)
-			auna = True
+			is입력지우기요청 = True
 		Catch ex As Exception
 			' Any error rolls the insert back. A message box appears only when bool창닫기처리 is True.
 			If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
@@ -286,7 +286,7 @@ Partial Public Class xMEMO_talk
 
 	'=============================================================================================================
 	Private Sub tb발신문자_DoubleClick(ByVal 발신인 As Object, ByVal e As System.EventArgs) Handles tb발신문자.DoubleClick
-		aumz = True
+		is마지막행이동요청 = True
 	End Sub
 	Private Sub tb발신문자_KeyDown(ByVal 발신인 As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb발신문자.KeyDown
 		' Enter without Shift sends through bt전송_Click. Shift+Enter is left to the text box.
@@ -314,7 +314,7 @@ Partial Public Class xMEMO_talk
 		' Any result other than Cancel saves the font string and flags a redraw.
 		If 트폰트다이어로그.ShowDialog <> DialogResult.Cancel Then
 			cfg("", F폰트문자열생성(트폰트다이어로그.Font))
-			aumx = True
+			is본문행작성요청 = True
 		End If
 	End Sub
 	'=============================================================================================================

@@ -168,63 +168,63 @@ Partial Public Class xMEMO_talk
         If is최초팝업_알림금지 Then
             '최초 팝업일 경우
             is최초팝업_알림금지 = False
-            aumr = False '창 열림음/창이 열릴때 소리나는 문제
-            aumy = True '창깜빡임
+            is창열림음요청 = False '창 열림음/창이 열릴때 소리나는 문제
+            is창깜빡임요청 = True '창깜빡임
 
         End If
 
-        ' Both aumt and aumu turn into aumv, but only aumt makes the panel visible. Either way the
+        ' Both is팝업표시요청 and is팝업확인요청 turn into is팝업확인대기, but only is팝업표시요청 makes the panel visible. Either way the
         ' popup check below then runs at least once.
-        If auoc AndAlso (aumt = True Or aumu = True) Then
-            If aumt = True Then
+        If auoc AndAlso (is팝업표시요청 = True Or is팝업확인요청 = True) Then
+            If is팝업표시요청 = True Then
                 pn팝업.Visible = True
             End If
-            aumt = False
-            aumu = False
-            aumv = True
+            is팝업표시요청 = False
+            is팝업확인요청 = False
+            is팝업확인대기 = True
         End If
 
         ' If x팝업유지 is True after 스크롤상태확인, the panel is hidden, and both the 본문행작성 step and the scroll
         ' to the last row are queued for the same tick.
-        If auoc AndAlso (pn팝업.Visible Or aumv = True) Then
+        If auoc AndAlso (pn팝업.Visible Or is팝업확인대기 = True) Then
             스크롤상태확인(x팝업유지, x도착시간갱신)
             If x팝업유지 Then
                 pn팝업.Visible = False
-                aumv = False
-                aumx = True
-                aumz = True
+                is팝업확인대기 = False
+                is본문행작성요청 = True
+                is마지막행이동요청 = True
             End If
         End If
 
         ' The open sound object is created only when the "창열림소리Y" config value is exactly "Y".
-        If auoc AndAlso aumr Then
-            aumr = False
+        If auoc AndAlso is창열림음요청 Then
+            is창열림음요청 = False
             Dim t = util.cfgRead("창열림소리Y", "", "")
             If t = "Y" Then
                 Dim f As New clsTaskBarObj("", s최신글작성자, auny, 10000, Me)
             End If
         End If
 
-        If auoc AndAlso aums Then
-            aums = False
+        If auoc AndAlso is창열림출력요청 Then
+            is창열림출력요청 = False
             Dim f2 As New clsTaskBarObj("", "분류코드", aunz, 3600000, Me)
         End If
 
-        If auoc AndAlso aumy Then
-            aumy = False
+        If auoc AndAlso is창깜빡임요청 Then
+            is창깜빡임요청 = False
             ' Calls 알림음재생 with False, so the alert sound plays only when the form is not active or
             ' is minimized.
             알림음재생(False)
             util.FlashForm(Me.Handle)
         End If
 
-        If auoc AndAlso aumx Then
-            aumx = False
+        If auoc AndAlso is본문행작성요청 Then
+            is본문행작성요청 = False
             본문행작성()
         End If
 
-        If auoc AndAlso aumz Then
-            aumz = False
+        If auoc AndAlso is마지막행이동요청 Then
+            is마지막행이동요청 = False
             ' An empty sheet is skipped, because SetActiveCell on row RowCount - 1 would then
             ' address row -1.
             If fpS.RowCount > 0 Then
@@ -233,8 +233,8 @@ Partial Public Class xMEMO_talk
             End If
         End If
 
-        If auoc AndAlso auna Then
-            auna = False
+        If auoc AndAlso is입력지우기요청 Then
+            is입력지우기요청 = False
             tb발신문자.Text = ""
             tb발신문자.Focus()
         End If
@@ -426,12 +426,12 @@ Partial Public Class xMEMO_talk
         c.AnyColor = True
         If c.ShowDialog = DialogResult.OK Then
             ' The new colour is saved first and the profile arrays reloaded before xM덧글_talk로드(False)
-            ' runs, so the refresh sees the new colour. aumx then queues the 본문행작성 step for the
+            ' runs, so the refresh sees the new colour. is본문행작성요청 then queues the 본문행작성 step for the
             ' next tick.
             XMEMO.profile내덧글색상(autokey, c.Color, Color.Black, True)
             사용자색상로딩()
             xM덧글_talk로드(False)
-            aumx = True
+            is본문행작성요청 = True
         End If
     End Sub
 
