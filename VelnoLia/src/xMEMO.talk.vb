@@ -123,8 +123,8 @@ Partial Public Class xMEMO_talk
     ''' </summary>
     Private dt메모 As DataTable
     Private aunk, s수신자명단, s올린파일명, aunn As String
-    Private auno, aunp, aunq, aunr As String
-    Private auns, aunt As DataTable
+    Private s이전전체메모, s이전전체문자들, s새글제목, aunr As String
+    Private auns, dt덧글 As DataTable
     Private s직전덧글 As String
     Private s직전덧글읽은사람 As String
     Private n직전덧글번호 As Integer

@@ -23,11 +23,11 @@ Partial Public Class xMEMO_talk
 		Dim conn As New OleDb.OleDbConnection(config.ConnStr)
 		'***************************************************************************************************
 		Dim cmdtext As String = "select * from TBLMemo_talk where groupkey=" & autokey & "" & autokey & " order by pdate" : Dim Ad As New OleDb.OleDbDataAdapter(cmdtext, conn)
-		aunt = New DataTable
+		dt덧글 = New DataTable
 		Try
 			' Read records are written on the same open connection before the Finally block closes
 			' it.
-			conn.Open() : Ad.Fill(aunt)
+			conn.Open() : Ad.Fill(dt덧글)
 			'----------------------------------------------------------------------------------------------------
 			XMEMO.F읽음기록(aumq, conn, autokey)
 			'----------------------------------------------------------------------------------------------------
@@ -44,11 +44,11 @@ Partial Public Class xMEMO_talk
 		Dim 새글있음 As Boolean : Dim 참여중 As Boolean : Dim 최하단보는중 As Boolean : Dim 스크롤위치 As Boolean
 
 		Dim 수신자목록 As String = "" : Dim 읽은사람 As String = "" : Dim 앞단전체문자들 As String = "" : Dim 앞단전체메모 As String = ""
-		s직전덧글 = "" : s직전덧글읽은사람 = "" : n직전덧글번호 = 0 : s최신글작성자 = "" : auny = "" : aunz = "" : aunq = ""
+		s직전덧글 = "" : s직전덧글읽은사람 = "" : n직전덧글번호 = 0 : s최신글작성자 = "" : auny = "" : aunz = "" : s새글제목 = ""
 		Dim 전건일자 As String = "" : Dim 읽은사람표시 As String = "" : Dim 팝업문자 As String = ""
 		auns.Clear()
-		For i As Integer = 0 To aunt.Rows.Count - 1
-			With aunt.Rows(i)
+		For i As Integer = 0 To dt덧글.Rows.Count - 1
+			With dt덧글.Rows(i)
 				수신자목록 = NullToStr(.Item(""))
 				읽은사람 = NullToStr(.Item(""))
 				XMEMO.F읽은사람(CStr(.Item("")), 읽은사람, 읽은사람표시)
@@ -61,7 +61,7 @@ Partial Public Class xMEMO_talk
 					' the previous drawn row, so two posts on the same day share one header.
 					If 전건일자 <> drLEFT(CStr(.Item("")), 10) Then
 						전건일자 = drLEFT(CStr(.Item("")), 10)
-						덧글행추가(aunt.Rows(i), "", 전건일자 & "" & YOIL(CTOD(전건일자), False) & "", 읽은사람표시)
+						덧글행추가(dt덧글.Rows(i), "", 전건일자 & "" & YOIL(CTOD(전건일자), False) & "", 읽은사람표시)
 						앞단전체문자들 &= 전건일자
 					End If
 					' After the loop, s최신글작성자 and auny hold the newest drawn post's values.
@@ -69,7 +69,7 @@ Partial Public Class xMEMO_talk
 					auny = CStr(.Item(""))
 					앞단전체문자들 &= .Item("") & .Item("") & .Item("") & 읽은사람표시
 					앞단전체메모 &= .Item("") & .Item("") & .Item("")
-					덧글행추가(aunt.Rows(i), "", CStr(.Item("")), 읽은사람표시)
+					덧글행추가(dt덧글.Rows(i), "", CStr(.Item("")), 읽은사람표시)
 					' The user's own post stores its values for later use. Another user's post
 					' updates the popup label and may raise an urgent notice.
 					If .Item("") = config.xID Then
@@ -109,7 +109,7 @@ Partial Public Class xMEMO_talk
 					End If
 				End If
 				If s최신글작성자 <> "" Then
-					aunq = aund & "" & s최신글작성자 & "" & SUBS(CStr(.Item("")), 12, 5) & "" & SUBS(CStr(.Item("")), 1, 10) & "" & YOIL(CTOD(SUBS(CStr(.Item("")), 1, 10)), False) & ""
+					s새글제목 = aund & "" & s최신글작성자 & "" & SUBS(CStr(.Item("")), 12, 5) & "" & SUBS(CStr(.Item("")), 1, 10) & "" & YOIL(CTOD(SUBS(CStr(.Item("")), 1, 10)), False) & ""
 				End If
 			End With
 		Next
@@ -127,39 +127,39 @@ Partial Public Class xMEMO_talk
 			is참여종료 = True
 			Exit Sub
 		End If
-		If 앞단전체메모 <> auno AndAlso aunz <> "" Then
+		If 앞단전체메모 <> s이전전체메모 AndAlso aunz <> "" Then
 			' The tail beyond the old length is the text appended since the last load. For
 			' example, old 120 characters and new 150 give the last 30.
-			Dim 추가메모 As String = drRIGHT(앞단전체메모, 앞단전체메모.Length - auno.Length)
+			Dim 추가메모 As String = drRIGHT(앞단전체메모, 앞단전체메모.Length - s이전전체메모.Length)
 			If drAT("", 추가메모, False) > 0 Then
 				is창열림출력요청 = True
 			End If
 		End If
-		If 앞단전체메모 <> auno Or 앞단전체문자들 <> aunp Then
+		If 앞단전체메모 <> s이전전체메모 Or 앞단전체문자들 <> s이전전체문자들 Then
 			' When the view is not at the bottom, scrolling is deferred so the reader's position
 			' is kept.
 			스크롤상태확인(최하단보는중, 스크롤위치)
 			If auoc AndAlso Not 최하단보는중 Then
-				If s최신글작성자 <> config.xID AndAlso 앞단전체메모 <> auno Then
+				If s최신글작성자 <> config.xID AndAlso 앞단전체메모 <> s이전전체메모 Then
 					is팝업표시요청 = True
 				End If
 				is팝업확인요청 = True
 				스크롤대기 = True
 			End If
 		End If
-		If 앞단전체메모 <> auno Then
+		If 앞단전체메모 <> s이전전체메모 Then
 			새글있음 = True
 			화면변경 = True
-			auno = 앞단전체메모
-			aunp = 앞단전체문자들
-		ElseIf 앞단전체문자들 <> aunp Then
+			s이전전체메모 = 앞단전체메모
+			s이전전체문자들 = 앞단전체문자들
+		ElseIf 앞단전체문자들 <> s이전전체문자들 Then
 			화면변경 = True
-			' While scrolling is deferred, aunp is left unchanged so the same change is detected
+			' While scrolling is deferred, s이전전체문자들 is left unchanged so the same change is detected
 			' again on the next load.
 			If Not 스크롤대기 Then
-				aunp = 앞단전체문자들
+				s이전전체문자들 = 앞단전체문자들
 			End If
-		ElseIf aunt.Rows.Count <= 1 Then
+		ElseIf dt덧글.Rows.Count <= 1 Then
 			화면변경 = True
 		End If
 		' Redraw flags are raised only when no scroll is pending.
@@ -179,12 +179,12 @@ Partial Public Class xMEMO_talk
 				tb발신문자.Focus()
 			End If
 		End If
-		If 새글있음 And aunq <> "" Then
+		If 새글있음 And s새글제목 <> "" Then
 			If InvokeRequired Then
-				Dim 제목 As String = aunq
+				Dim 제목 As String = s새글제목
 				BeginInvoke(New MethodInvoker(Sub() Text = 제목))
 			Else
-				Text = aunq
+				Text = s새글제목
 			End If
 		End If
 		is덧글로드중 = False

@@ -9,7 +9,7 @@ Partial Public Class xMEMO_talk
     ''' Builds the memo thread in the fpS grid. For each row of dt메모 it writes a header row, a blank
     ''' row, a writer-and-time row and a body row, then an attachment row when aune is set and a
     ''' closing row. It then writes two or four rows for each row of auns, looking up stored picture
-    ''' bytes in aunt. Each new row starts by passing the shared cursor rowPos to 다음행확보, and every
+    ''' bytes in dt덧글. Each new row starts by passing the shared cursor rowPos to 다음행확보, and every
     ''' cell's column is found by name through fp컬럼유틸.pos, so the column layout is defined outside
     ''' this method. Writer colours come from the parallel arrays a사번목록 and a사번색상, and at the end the
     ''' grid is cut back to the rows written and fp_SizeChanged is called once.
@@ -170,9 +170,9 @@ Partial Public Class xMEMO_talk
                 drMEMO = Nothing
             Next
 
-            ' DataView.Find at the image branch needs a sort order. It is set only when aunt has
-            ' rows; with an empty aunt, Find fails and that failure is caught there.
-            If aunt.Rows.Count > 0 Then aunt.DefaultView.Sort = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829040)
+            ' DataView.Find at the image branch needs a sort order. It is set only when dt덧글 has
+            ' rows; with an empty dt덧글, Find fails and that failure is caught there.
+            If dt덧글.Rows.Count > 0 Then dt덧글.DefaultView.Sort = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829040)
 
             Dim replyIndex As Integer
             ' Replies are taken from auns in their stored order, after all memos, so they always
@@ -268,12 +268,12 @@ Partial Public Class xMEMO_talk
                         Dim imageButton As New ButtonCellType
                         Try
                             Dim img As Image : img = Nothing
-                            ' Find returns -1 when no row of aunt has the key; Item(-1) then
+                            ' Find returns -1 when no row of dt덧글 has the key; Item(-1) then
                             ' throws and the text fallback is used.
-                            Dim rowid As Integer : rowid = aunt.DefaultView.Find(drMEMO2(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829686)))
+                            Dim rowid As Integer : rowid = dt덧글.DefaultView.Find(drMEMO2(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829686)))
                             ' DirectCast needs the stored field to be a Byte array; a DBNull or
                             ' any other type throws and falls to the Catch.
-                            Dim data() As Byte = DirectCast(aunt.DefaultView.Item(rowid)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829704)), Byte())
+                            Dim data() As Byte = DirectCast(dt덧글.DefaultView.Item(rowid)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3829704)), Byte())
                             Dim mStream As New System.IO.MemoryStream(data, 0, data.Length)
                             Using (mStream)
                                 mStream.Write(data, 0, data.Length)
