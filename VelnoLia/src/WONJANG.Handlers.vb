@@ -110,7 +110,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' The management-cost combo is usable only when a specific management cost is chosen instead
     ''' of all of them.
     ''' </summary>
-    Private Sub asff(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd관리비선택.CheckedChanged, rd전체관리비.CheckedChanged
+    Private Sub rd관리비선택_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd관리비선택.CheckedChanged, rd전체관리비.CheckedChanged
         If rd전체관리비.Checked Then
             cb관리비.Enabled = False
         Else
@@ -122,16 +122,16 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' Mouse clicks on the account list rerun the book-kind evaluation so the checked items are
     ''' read again.
     ''' </summary>
-    Private Sub asfg(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lst계정.MouseUp
-        asfh(sender, e)
+    Private Sub lst계정_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lst계정.MouseUp
+        rd매입장_CheckedChanged(sender, e)
     End Sub
     ''' <summary>
     ''' Recomputes the book kind asay from the radio buttons and the checked accounts, and sets the
     ''' window title. asay is -1 for sales, -2 for purchase, -3 for all accounts, -4 for the pair at
     ''' list indices 6 and 7, 0 for none, and otherwise the two leading digits of the single checked
-    ''' item. asfi relies on asay to pick a layout.
+    ''' item. bt양식변경_Click relies on asay to pick a layout.
     ''' </summary>
-    Private Sub asfh(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd매입장.CheckedChanged, rd매출장.CheckedChanged, rd기타.CheckedChanged, ck전체계정.CheckedChanged, ck현금대체합산.CheckedChanged
+    Private Sub rd매입장_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd매입장.CheckedChanged, rd매출장.CheckedChanged, rd기타.CheckedChanged, ck전체계정.CheckedChanged, ck현금대체합산.CheckedChanged
         Dim index As Integer
         ' Empties asag so AADD rebuilds it from the current checks instead of appending to the
         ' previous selection.
@@ -207,7 +207,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' gives 40. When none of the listed kinds apply, the layout combo index 0, 1 or 2 chooses 42,
     ''' 53 or 54, and no selection leaves formNo at 0.
     ''' </summary>
-    Private Sub asfi(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
+    Private Sub bt양식변경_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim formNo As Integer
         If asay = 13 Then
             formNo = 13
@@ -239,7 +239,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' Checking the all-options box locks the individual print filters so they cannot be changed
     ''' one by one.
     ''' </summary>
-    Private Sub asfj(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck전체.CheckedChanged
+    Private Sub ck전체_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck전체.CheckedChanged
         Dim allChecked As Boolean = ck전체.Checked
         ck단가.Enabled = Not allChecked
         ck수량.Enabled = Not allChecked
@@ -282,7 +282,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Closes the form on Escape and marks the key as handled so it goes no further.
     ''' </summary>
-    Private Sub asfl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub WONJANG_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True
@@ -295,14 +295,14 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' result(0) narrows the range to that one customer, keeps the id in asbw and checks the
     ''' single-customer option.
     ''' </summary>
-    Private Sub asfm(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처.Click
+    Private Sub bt거래처_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처.Click
         Dim result() As String
         Me.Cursor = Cursors.WaitCursor
         asbw = 0
         result = CType(G_EDIT(0, CType(tb거래처시작범위.Text, System.String), False, ascd, False, False), String())
 
         ' The lookup receives the flag value from before this line. Button clicks after the first
-        ' pass True, while asfn clears it first so an Enter key passes False.
+        ' pass True, while tb거래처시작범위_KeyDown clears it first so an Enter key passes False.
         ascd = True
 
         ' A zero or negative id leaves both boxes unchanged and asbw at 0.
@@ -320,11 +320,11 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' Enter in the start box runs the customer lookup with the flag cleared, then moves focus to
     ''' print.
     ''' </summary>
-    Private Sub asfn(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb거래처시작범위.KeyDown
+    Private Sub tb거래처시작범위_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb거래처시작범위.KeyDown
         If e.KeyValue = Keys.Enter Then
             e.Handled = True
             ascd = False
-            asfm(sender, e)
+            bt거래처_Click(sender, e)
             bt인쇄.Focus()
         End If
     End Sub
@@ -332,7 +332,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Enter in the end box only moves focus to print, without any lookup.
     ''' </summary>
-    Private Sub asfo(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb거래처끝범위.KeyDown
+    Private Sub tb거래처끝범위_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb거래처끝범위.KeyDown
         If e.KeyValue = Keys.Enter Then
             e.Handled = True
 
@@ -344,7 +344,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' Same pattern for employees: a positive id fills both boxes and is stored in asbx, and there
     ''' is no repeat flag.
     ''' </summary>
-    Private Sub asfp(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt사원.Click
+    Private Sub bt사원_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt사원.Click
         Dim result() As String
         asbx = 0
         result = CType(S_EDIT(0, CType(tb사원시작범위.Text, System.String), False, False), String())
@@ -355,17 +355,17 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
         End If
     End Sub
 
-    Private Sub asfq(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb사원시작범위.KeyDown
+    Private Sub tb사원시작범위_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb사원시작범위.KeyDown
         If e.KeyValue = Keys.Enter Then
             e.Handled = True
-            asfp(sender, e)
+            bt사원_Click(sender, e)
         End If
     End Sub
     ''' <summary>
     ''' Same pattern for items, with asce playing the role that ascd plays for customers, and the id
     ''' kept in asby.
     ''' </summary>
-    Private Sub asfr(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품명.Click
+    Private Sub bt품명_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품명.Click
         asby = 0
         Dim result() As String
         result = CType(ITEMEDIT(0, tb품목시작범위.Text, "", False, asce, False, False, 0, ""), System.String())
@@ -378,32 +378,32 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
         End If
     End Sub
 
-    Private Sub asfs(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb품목시작범위.KeyDown
+    Private Sub tb품목시작범위_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb품목시작범위.KeyDown
         If e.KeyValue = Keys.Enter Then
             e.Handled = True
             asce = False
-            asfr(sender, e)
+            bt품명_Click(sender, e)
         End If
     End Sub
     ''' <summary>
     ''' The print-all label shows only while both employee boxes are blank, and whitespace alone
     ''' counts as blank.
     ''' </summary>
-    Private Sub asft(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb사원끝범위.TextChanged, tb사원시작범위.TextChanged
+    Private Sub tb사원끝범위_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb사원끝범위.TextChanged, tb사원시작범위.TextChanged
         If tb사원시작범위.Text.Trim = "" And tb사원끝범위.Text.Trim = "" Then
             lb사원전체출력.Visible = True
         Else
             lb사원전체출력.Visible = False
         End If
     End Sub
-    Private Sub asfu(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb품목시작범위.TextChanged, tb품목끝범위.TextChanged
+    Private Sub tb품목시작범위_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb품목시작범위.TextChanged, tb품목끝범위.TextChanged
         If tb품목시작범위.Text.Trim = "" And tb품목끝범위.Text.Trim = "" Then
             lb품목전체출력.Visible = True
         Else
             lb품목전체출력.Visible = False
         End If
     End Sub
-    Private Sub asfv(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb거래처끝범위.TextChanged, tb거래처시작범위.TextChanged
+    Private Sub tb거래처끝범위_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb거래처끝범위.TextChanged, tb거래처시작범위.TextChanged
         If tb거래처시작범위.Text.Trim = "" And tb거래처끝범위.Text.Trim = "" Then
             lb거래처전체출력.Visible = True
         Else
@@ -414,7 +414,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' The layout button is disabled when the external-file option is checked, and otherwise
     ''' follows ChkPass.
     ''' </summary>
-    Private Sub asfw(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck외부파일작성용.CheckedChanged
+    Private Sub ck외부파일작성용_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck외부파일작성용.CheckedChanged
         If ck외부파일작성용.Checked Then
             bt양식변경.Enabled = False
         ElseIf Not ChkPass(dd양식관리, 70, "") Then
@@ -424,7 +424,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
         End If
     End Sub
 
-    Private Sub asfx(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt도움말.Click
+    Private Sub bt도움말_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt도움말.Click
         Dim help As New QNAhelp
         help.url = UtilWebService.url_Help(1064)
         help.Show()
@@ -435,7 +435,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' it spans the month of x가상시계, taking the first eight characters of DTOC output and appending
     ''' "01", with ENDDAY giving the last day.
     ''' </summary>
-    Private Sub asfy(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
+    Private Sub ck오늘_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
         If Not arwn Then Return
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yyyy년 M월 d일 dddd"
@@ -451,7 +451,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
             dt2.Value = CTOD(ENDDAY(DTOC(x가상시계, False, 0)))
         End If
     End Sub
-    Private Sub asfz(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt오늘.Click
+    Private Sub bt오늘_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt오늘.Click
         dt1.Value = Today
         dt2.Value = Today
     End Sub
@@ -461,7 +461,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' week, and dt2 becomes the Saturday after it. Any failure, such as a value below MinDate, is
     ''' swallowed and leaves the pickers as far as they got.
     ''' </summary>
-    Private Sub asga(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전주.Click
+    Private Sub bt전주_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전주.Click
         Dim dayOfWeek As Integer
         dayOfWeek = dt1.Value.DayOfWeek
         Try
@@ -477,7 +477,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Moves dt1 back one day and makes the range that single day.
     ''' </summary>
-    Private Sub asgb(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전일.Click
+    Private Sub bt전일_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전일.Click
         Try
             dt1.Value = CTOD(DTOC(dt1.Value.AddDays(-1), False, 0))
             dt2.Value = dt1.Value
@@ -489,7 +489,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Spans the month of x가상시계, not the month shown in the pickers.
     ''' </summary>
-    Private Sub asgc(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
+    Private Sub bt금월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
 
         Try
             dt1.Value = CTOD(drLEFT(DTOC(x가상시계, False, 0), 8) & ("01"))
@@ -504,7 +504,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' Steps back one month from dt1 to its first day. dt2 is derived from the new dt1, so the
     ''' range covers exactly that month.
     ''' </summary>
-    Private Sub asgd(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전월.Click
+    Private Sub bt전월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전월.Click
 
         Try
             dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddMonths(-1), False, 0), 8) & ("01"))
@@ -518,7 +518,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Spans Sunday through Saturday of the week of x가상시계.
     ''' </summary>
-    Private Sub asge(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금주.Click
+    Private Sub bt금주_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금주.Click
 
         Dim dayOfWeek As Integer
 
@@ -537,7 +537,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' Builds both ends from the first four characters of DTOC output for x가상시계 followed by fixed
     ''' suffixes, and a failed conversion is swallowed.
     ''' </summary>
-    Private Sub asgf(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
+    Private Sub bt금년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
             dt1.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-01-01")
             dt2.Value = CTOD(drLEFT(DTOC(x가상시계.AddYears(0), False, 0), 4) & "-12-31")
@@ -550,7 +550,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Same construction from dt1 moved back a year, and dt2 reads the already updated dt1.
     ''' </summary>
-    Private Sub asgg(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전년.Click
+    Private Sub bt전년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전년.Click
         Try
             dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-01-01")
             dt2.Value = CTOD(drLEFT(DTOC(dt1.Value, False, 0), 4) & "-12-31")

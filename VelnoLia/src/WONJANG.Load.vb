@@ -405,14 +405,14 @@ NEXTPROG:
         ck동일품명합산_brinoVia.Enabled = Not (a OrElse MAINWORK = foFOXA78)
         ck품목별집계.Enabled = Not a
         ' The account list and cost group box are disabled only on start. On the idle path,
-        ' asfh is called instead so that book-dependent states are recomputed.
+        ' rd매입장_CheckedChanged is called instead so that book-dependent states are recomputed.
         If a Then
             lst계정.Enabled = Not a
             gb관리비.Enabled = Not a
             arwr = CInt(ToSECOND(Now))
             bt종료.Text = foFOXA79
         Else
-            asfh(New Object(), New System.EventArgs())
+            rd매입장_CheckedChanged(New Object(), New System.EventArgs())
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             bt종료.Text = foFOXA80
         End If

@@ -14,7 +14,7 @@ Partial Public Class WONJANG
     ''' kind (asay) with the window title, as their handlers do on a change.
     ''' </summary>
     Private Sub 화면설정(ByVal a As Object, ByVal b As System.EventArgs)
-        asff(a, b)
-        asfh(a, b)
+        rd관리비선택_CheckedChanged(a, b)
+        rd매입장_CheckedChanged(a, b)
     End Sub
 End Class
