@@ -43,7 +43,7 @@ Partial Public Class WS_ITEM
    ''' </summary>
    Dim asoy, asoz As Int32
 
-   Private Sub aspn(a As Object, b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+   Private Sub WS_ITEM_FormClosing(a As Object, b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
       ' Normal state first, so that a maximized or minimized window saves its normal bounds and
       ' not the screen size.
@@ -121,7 +121,7 @@ Partial Public Class WS_ITEM
    End Sub
 
 
-   Private Sub aspo(a As Object, b As System.EventArgs) Handles MyBase.Load
+   Private Sub WS_ITEM_Load(a As Object, b As System.EventArgs) Handles MyBase.Load
       ' Raises the shared count of open modal windows while this one is open.
       config.x모달창카운트 += 1
       Me.KeyPreview = True
