@@ -16,7 +16,7 @@ Partial Public Class XBROW
     ''' </summary>
     Dim 현재페이지 As Integer
 
-    Private Sub athr(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
+    Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
         ' A search always clears blank display and shows the paging panel before loading.
         is공란표시 = False
         pnPaging.Visible = True

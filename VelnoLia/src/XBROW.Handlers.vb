@@ -15,10 +15,10 @@ Partial Public Class XBROW
     Dim atgt As Integer
 
     Private Sub tb검색_KeyUp(sender As Object, e As KeyEventArgs) Handles tb검색.KeyUp
-        ' Enter runs athr, and Handled = True keeps the key from being processed further.
+        ' Enter runs bt검색_Click, and Handled = True keeps the key from being processed further.
         If e.KeyCode = Keys.Return Then
             e.Handled = True
-            athr(sender, e)
+            bt검색_Click(sender, e)
         End If
     End Sub
 

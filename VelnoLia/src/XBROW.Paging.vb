@@ -204,7 +204,7 @@ Partial Public Class XBROW
             FpItem.Focus()
         Else
             ' EVENT 만들어 버림 
-            athr(New Object, New EventArgs)
+            bt검색_Click(New Object, New EventArgs)
         End If
     End Sub
 
