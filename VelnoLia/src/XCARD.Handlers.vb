@@ -184,11 +184,11 @@ Partial Public Class XCARD
 
         Next
 
-        ' atpm runs while the connection is still open. Then atpq is called directly with
+        ' atpm runs while the connection is still open. Then cb정렬_SelectedIndexChanged is called directly with
         ' placeholder sender and event arguments, as if it were an event handler.
         atpm(Conn, lastRNum)
 
-        atpq(New Object, New System.EventArgs)
+        cb정렬_SelectedIndexChanged(New Object, New System.EventArgs)
 
         Conn.Close()
 
@@ -200,7 +200,7 @@ Partial Public Class XCARD
     ''' Reuses an open form found by menuGO.F폼존재 under "CARDITEM", or creates a new CardList. It is
     ''' shown inside n메인폼 only when the "MDI" setting from cfg숫자 is 0.
     ''' </summary>
-    Private Sub atqc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt카드대장인쇄.Click
+    Private Sub bt카드대장인쇄_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt카드대장인쇄.Click
 
         Dim F As System.Windows.Forms.Form
 
@@ -221,7 +221,7 @@ Partial Public Class XCARD
     ''' <summary>
     ''' Escape on the grid marks the key handled and closes the form.
     ''' </summary>
-    Private Sub atqd(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyUp
+    Private Sub fp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyUp
         Select Case e.KeyCode
             Case Keys.Escape
                 e.Handled = True
@@ -230,7 +230,7 @@ Partial Public Class XCARD
     End Sub
 
     ''' <summary>
-    ''' Same Escape-to-close behaviour as atqd, with no Handles clause of its own.
+    ''' Same Escape-to-close behaviour as fp_KeyUp, with no Handles clause of its own.
     ''' </summary>
     Private Sub atqe(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
@@ -241,7 +241,7 @@ Partial Public Class XCARD
     End Sub
 
     '조회하고 쓰자
-    Private Sub atqf(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt승인일이후읽기.Click
+    Private Sub bt승인일이후읽기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt승인일이후읽기.Click
         ' Opens its own connection just for the atpm call with an empty approval number and closes
         ' it afterwards.
         Dim Conn As OleDb.OleDbConnection
@@ -257,7 +257,7 @@ Partial Public Class XCARD
     ''' selected, only the cancellation date and time inputs are. It does nothing while atpc is
     ''' False or the save button is disabled.
     ''' </summary>
-    Private Sub atqg(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd승인.CheckedChanged, rd승인취소.CheckedChanged, rd환불.CheckedChanged
+    Private Sub rd승인_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd승인.CheckedChanged, rd승인취소.CheckedChanged, rd환불.CheckedChanged
         If atpc = False Or bt저장.Enabled = False Then Exit Sub
 
         bt승인일시.Enabled = rd승인.Checked
@@ -292,7 +292,7 @@ Partial Public Class XCARD
     ''' <summary>
     ''' Recalculates taxable amount and VAT after every key release in the approval amount box.
     ''' </summary>
-    Private Sub atqi(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb승인금액.KeyUp
+    Private Sub tb승인금액_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb승인금액.KeyUp
 
         atqh()
 
@@ -301,7 +301,7 @@ Partial Public Class XCARD
     ''' <summary>
     ''' Same recalculation when the service charge changes.
     ''' </summary>
-    Private Sub atqj(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb봉사료.KeyUp
+    Private Sub tb봉사료_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb봉사료.KeyUp
 
         atqh()
 
@@ -310,7 +310,7 @@ Partial Public Class XCARD
     ''' <summary>
     ''' Same recalculation when the tax-free amount changes.
     ''' </summary>
-    Private Sub atqk(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb면세금액.KeyUp
+    Private Sub tb면세금액_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb면세금액.KeyUp
 
         atqh()
 
@@ -321,7 +321,7 @@ Partial Public Class XCARD
     ''' are shown; for purchases, those are hidden and the purchase card type combo is shown
     ''' instead.
     ''' </summary>
-    Private Sub atql(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd매입.CheckedChanged, rd매출.CheckedChanged
+    Private Sub rd매입_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd매입.CheckedChanged, rd매출.CheckedChanged
 
         If atpc = False Then Exit Sub
 
@@ -344,7 +344,7 @@ Partial Public Class XCARD
     ''' Any change of the all, sales-only or purchases-only filter reloads the list through atpm on
     ''' a fresh connection, unless atpc is False.
     ''' </summary>
-    Private Sub atqm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd전체보기.CheckedChanged, rd매출만.CheckedChanged, rd매입만.CheckedChanged
+    Private Sub rd전체보기_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd전체보기.CheckedChanged, rd매출만.CheckedChanged, rd매입만.CheckedChanged
 
         If atpc = False Then Exit Sub
 

@@ -202,7 +202,7 @@ Partial Public Class XCARD
         Me.Text = "키퍼스카드 출력"
     End Sub
 
-    Private Sub atpn(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt검색.Click
+    Private Sub bt검색_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt검색.Click
         ' Nothing happens without a chosen search column or with an empty grid.
         If cb정렬.SelectedIndex < 0 Or fpS.RowCount = 0 Then Exit Sub
 
@@ -252,15 +252,15 @@ Partial Public Class XCARD
         fp.Focus()
     End Sub
 
-    Private Sub atpo(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
+    Private Sub tb검색_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' KeyValue 13 is Enter, which runs the same search as the search button.
         Select Case eventArgs.KeyValue
             Case 13
-                atpn(eventSender, eventArgs)
+                bt검색_Click(eventSender, eventArgs)
         End Select
     End Sub
 
-    Private Sub atpp(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt종료.Click
+    Private Sub bt종료_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt종료.Click
         ' The button caption acts as the state. In the first state, a click restores browse mode
         ' and switches the caption. In the other state, a click closes the form.
         If bt종료.Text <> "종료" Then
@@ -283,7 +283,7 @@ Partial Public Class XCARD
         End If
     End Sub
 
-    Private Sub atpq(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cb정렬.SelectedIndexChanged
+    Private Sub cb정렬_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cb정렬.SelectedIndexChanged
         ' Remembers the active row's diXCODE, sorts all rows by the chosen column and then diBSTR,
         ' both ascending, and reselects the first row with that code.
         If atpc = False Then Exit Sub
@@ -308,10 +308,10 @@ Partial Public Class XCARD
         End If
     End Sub
 
-    Private Sub atpr(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
+    Private Sub tb거래처_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
     End Sub
 
-    Private Sub atps(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt거래처.Click
+    Private Sub bt거래처_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt거래처.Click
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         atoq = 0
         ' G_EDIT returns the partner code in element 0 and its name in element 1. CDbl requires
@@ -343,7 +343,7 @@ Partial Public Class XCARD
     ''' Only a right-click changes the active cell here. It moves to column 0 of the clicked row and
     ''' adds that cell to the current selection without clearing earlier selections.
     ''' </summary>
-    Private Sub atpt(ByVal eventSender As System.Object, ByVal eventArgs As FarPoint.Win.Spread.CellClickEventArgs) Handles fp.CellClick
+    Private Sub fp_CellClick(ByVal eventSender As System.Object, ByVal eventArgs As FarPoint.Win.Spread.CellClickEventArgs) Handles fp.CellClick
         If fpS.RowCount = 0 Then Exit Sub
         Dim iX As Integer = eventArgs.Row
         If eventArgs.Button = Windows.Forms.MouseButtons.Right Then
