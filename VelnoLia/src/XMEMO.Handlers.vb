@@ -17,7 +17,7 @@ Partial Public Class XMEMO
     ''' Every checked row of both sheets is validated before any database write, so one row owned by
     ''' someone else cancels the whole delete and nothing is marked.
     ''' </summary>
-    Private Sub atxl(ByVal a As Object, ByVal b As EventArgs) Handles bt삭제.Click
+    Private Sub bt삭제_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt삭제.Click
         Dim 삭제번호들 As New ArrayList
         ' The handler ends here only when both the shared and the personal sheet are empty.
         If fps대화.RowCount = 0 AndAlso Fps개인메모.RowCount = 0 Then Exit Sub
@@ -85,7 +85,7 @@ Partial Public Class XMEMO
     ''' <summary>
     ''' Escape on the grid closes the form; Handled is set first so the key goes no further.
     ''' </summary>
-    Private Sub atxm(ByVal a As Object, ByVal b As KeyEventArgs) Handles fp대화.KeyUp
+    Private Sub fp대화_KeyUp(ByVal a As Object, ByVal b As KeyEventArgs) Handles fp대화.KeyUp
         Select Case b.KeyCode
             Case Keys.Escape
                 b.Handled = True
@@ -94,9 +94,9 @@ Partial Public Class XMEMO
     End Sub
 
     ''' <summary>
-    ''' Same Escape-to-close logic as atxm, taking a sender and key arguments.
+    ''' Same Escape-to-close logic as fp대화_KeyUp, taking a sender and key arguments.
     ''' </summary>
-    Private Sub atxn(ByVal a As Object, ByVal b As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub XMEMO_KeyDown(ByVal a As Object, ByVal b As KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             Case Keys.Escape
                 b.Handled = True
@@ -104,7 +104,7 @@ Partial Public Class XMEMO
         End Select
     End Sub
 
-    Private Sub atxo(ByVal a As Object, ByVal b As EventArgs) Handles bt읽기.Click
+    Private Sub bt읽기_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt읽기.Click
         XMEMO개인조회(Nothing, "")
     End Sub
 
@@ -112,14 +112,14 @@ Partial Public Class XMEMO
     ''' Polls a shared flag that other code raises; clearing it before the reload makes one request
     ''' cause exactly one reload.
     ''' </summary>
-    Private Sub atxp(ByVal a As Object, ByVal b As EventArgs) Handles tm_1sec갱신요청.Tick
+    Private Sub tm_1sec갱신요청_Tick(ByVal a As Object, ByVal b As EventArgs) Handles tm_1sec갱신요청.Tick
         If Not config.xXMEMOS갱신요청 Then Exit Sub
         config.xXMEMOS갱신요청 = False
         XMEMO개인조회(Nothing, "")
     End Sub
 
 
-    Private Sub atxq(ByVal a As Object, ByVal b As EventArgs) Handles bt대화창.Click
+    Private Sub bt대화창_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt대화창.Click
         If atwj Then
             MsgBox("집중 모드 입력 및 팝업창이 활성화 된 상태입니다." & Chr(13) & Chr(13) & _
                     "작성된 사항이 있으면 우선 등록후에," & Chr(13) & Chr(13) & _
@@ -399,7 +399,7 @@ Partial Public Class XMEMO
     ''' Opens the help window on the address that UtilWebService.url_Help returns for the given help
     ''' number.
     ''' </summary>
-    Private Sub atxr(ByVal a As Object, ByVal b As EventArgs) Handles bt도움말.Click
+    Private Sub bt도움말_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt도움말.Click
         Dim qna As New QNAhelp
         qna.url = UtilWebService.url_Help(2474)
         qna.Show()

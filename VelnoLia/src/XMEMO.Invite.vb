@@ -100,7 +100,7 @@ Partial Public Class XMEMO
                 Return False    '소유한사람은 통과
             End If
 
-            ' Position 1 of param1 is the same flag that atye shows as the 공개 menu check.
+            ' Position 1 of param1 is the same flag that ContextMenuStrip1_Opening shows as the 공개 menu check.
             If is공개검사 AndAlso SUBS(str권한, 1, 1) <> "1" Then
                 Return False
             End If
@@ -116,7 +116,7 @@ Partial Public Class XMEMO
     ''' through XMEMO등록 with "__". With no match, the user confirms and XMEMO_editNew opens as an
     ''' immediate conversation request.
     ''' </summary>
-    Private Sub atxs(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt초대.Click
+    Private Sub bt초대_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt초대.Click
         If Not F시계동기화(False, False) Then
             MsgBox("시계동기화에 실패하였습니다", MsgBoxStyle.Information, "시계동기화")
             Exit Sub
@@ -175,7 +175,7 @@ Partial Public Class XMEMO
     ''' An empty list makes atxu search for an existing all-user conversation. If one exists it is
     ''' reopened; otherwise, after confirmation, XMEMO_editNew gets an empty p선택된사용자.
     ''' </summary>
-    Private Sub atxt(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전체초대.Click
+    Private Sub bt전체초대_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전체초대.Click
         If Not F시계동기화(False, False) Then
             MsgBox("시계동기화에 실패하였습니다", MsgBoxStyle.Information, "시계동기화")
             Exit Sub
@@ -282,9 +282,9 @@ Partial Public Class XMEMO
 
     ''' <summary>
     ''' atwj is set before the empty check, so the context menu knows its source grid even when that
-    ''' grid is empty. A right-click makes the row active because atye reads ActiveRowIndex.
+    ''' grid is empty. A right-click makes the row active because ContextMenuStrip1_Opening reads ActiveRowIndex.
     ''' </summary>
-    Private Sub atxv(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp개인메모.CellClick
+    Private Sub Fp개인메모_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp개인메모.CellClick
         atwj = True
         If Fps개인메모.RowCount = 0 Then Exit Sub
         Dim ir As Integer = e.Row
@@ -297,9 +297,9 @@ Partial Public Class XMEMO
     End Sub
 
     ''' <summary>
-    ''' This is the conversation-grid twin of atxv; clearing atwj points the context menu at fps대화.
+    ''' This is the conversation-grid twin of Fp개인메모_CellClick; clearing atwj points the context menu at fps대화.
     ''' </summary>
-    Private Sub atxw(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles fp대화.CellClick
+    Private Sub fp대화_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles fp대화.CellClick
         atwj = False
         If fps대화.RowCount = 0 Then Exit Sub
 
@@ -317,7 +317,7 @@ Partial Public Class XMEMO
     ''' Clears every check box, checks only the double-clicked user and then runs the normal invite
     ''' path. The result is a one-to-one conversation with that user, new or reopened.
     ''' </summary>
-    Private Sub atxx(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp접속자.CellDoubleClick
+    Private Sub Fp접속자_CellDoubleClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp접속자.CellDoubleClick
         If Fp접속자S.RowCount = 0 Then Exit Sub
         Dim i As Integer
         For i = 0 To Fp접속자S.RowCount - 1
@@ -325,12 +325,12 @@ Partial Public Class XMEMO
         Next
         Dim ir As Integer = e.Row
         Fp접속자S.Cells(ir, 0).Value = True
-        atxs(sender, e)
+        bt초대_Click(sender, e)
     End Sub
     ''' <summary>
-    ''' A memo whose 아이디 is the current user goes to bt수정_Click; a memo from anyone else goes to atxq.
+    ''' A memo whose 아이디 is the current user goes to bt수정_Click; a memo from anyone else goes to bt대화창_Click.
     ''' </summary>
-    Private Sub atxy(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp개인메모.CellDoubleClick
+    Private Sub Fp개인메모_CellDoubleClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp개인메모.CellDoubleClick
         If Fps개인메모.RowCount = 0 Then Exit Sub
         Dim i As Integer = Fps개인메모.ActiveRowIndex
         Dim drid As String = Fps개인메모.Cells(i, atws.pos("아이디", True, True)).Text
@@ -338,7 +338,7 @@ Partial Public Class XMEMO
         If drid = xID Then
             bt수정_Click(sender, e)
         Else
-            atxq(sender, e)
+            bt대화창_Click(sender, e)
         End If
     End Sub
 
@@ -346,7 +346,7 @@ Partial Public Class XMEMO
     ''' Fills XMEMO_Invite with the checked users and takes its edited list back only on OK. It then
     ''' looks for an existing conversation with that list.
     ''' </summary>
-    Private Sub atxz(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt그룹초대.Click
+    Private Sub bt그룹초대_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt그룹초대.Click
         If Not F시계동기화(False, False) Then
             MsgBox("시계동기화에 실패하였습니다", MsgBoxStyle.Information, "시계동기화")
             Exit Sub
@@ -375,7 +375,7 @@ Partial Public Class XMEMO
         Else
             ' The user's own token is removed before the prompt. If nobody else is left, the
             ' prompt says "여러분" and no title prefix is added, so XMEMO_editNew gets an empty list
-            ' as in atxt.
+            ' as in bt전체초대_Click.
             p선택된사용자 = STRT(p선택된사용자, ":" & xID & ";", "")
             Dim str사용자명 As String = p선택된사용자
             str사용자명 = STRT(str사용자명, ":", "")
@@ -404,26 +404,26 @@ Partial Public Class XMEMO
     ''' Each of the four menu handlers flips its own item's check before calling atyf, so atyf
     ''' always sees the new state.
     ''' </summary>
-    Private Sub atya(ByVal sender As Object, ByVal e As System.EventArgs) Handles 공개ToolStripMenuItem.Click
+    Private Sub 공개ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 공개ToolStripMenuItem.Click
         공개ToolStripMenuItem.Checked = Not (공개ToolStripMenuItem.Checked)
         atyf()
 
     End Sub
-    Private Sub atyb(ByVal sender As Object, ByVal e As System.EventArgs) Handles 팝업ToolStripMenuItem.Click
+    Private Sub 팝업ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 팝업ToolStripMenuItem.Click
 
         팝업ToolStripMenuItem.Checked = Not (팝업ToolStripMenuItem.Checked)
         atyf()
 
     End Sub
 
-    Private Sub atyc(ByVal sender As Object, ByVal e As System.EventArgs) Handles 화면고정ToolStripMenuItem.Click
+    Private Sub 화면고정ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 화면고정ToolStripMenuItem.Click
 
         화면고정ToolStripMenuItem.Checked = Not (화면고정ToolStripMenuItem.Checked)
         atyf()
 
     End Sub
 
-    Private Sub atyd(ByVal sender As Object, ByVal e As System.EventArgs) Handles 간단한화면ToolStripMenuItem.Click
+    Private Sub 간단한화면ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 간단한화면ToolStripMenuItem.Click
         간단한화면ToolStripMenuItem.Checked = Not (간단한화면ToolStripMenuItem.Checked)
         atyf()
 
@@ -435,7 +435,7 @@ Partial Public Class XMEMO
     ''' the four checks are set from characters 1, 65, 85 and 86 of param1; a character "1" means
     ''' checked.
     ''' </summary>
-    Private Sub atye(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
+    Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
         Dim fps As FarPoint.Win.Spread.SheetView
         If atwj Then
             fps = Fps개인메모

@@ -307,11 +307,11 @@ Partial Public Class XMEMO
         '20181215 실시간 메모팝업 수정
         Dim xChk As String = fps대화.Cells(nRowIDX, atws.pos("IDX_xi", True, True)).Text
         ' Rows whose IDX_xi text equals the current user go to editing; every other row goes to
-        ' atxq.
+        ' bt대화창_Click.
         If xChk = xID Then
             bt수정_Click(sender, e)
         Else
-            atxq(sender, e)
+            bt대화창_Click(sender, e)
         End If
 
     End Sub
