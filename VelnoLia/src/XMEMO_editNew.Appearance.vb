@@ -5,7 +5,7 @@ Partial Public Class XMEMO_editNew
 
 #Region "변수"
     ''' <summary>
-    ''' Checked on every timer tick in aufx, and the form closes on the first tick after this
+    ''' Checked on every timer tick in tm1Sec창닫기_Tick, and the form closes on the first tick after this
     ''' becomes True.
     ''' </summary>
     Dim aucy As Boolean
@@ -20,7 +20,7 @@ Partial Public Class XMEMO_editNew
     ''' </summary>
     Dim audn() As Byte
     ''' <summary>
-    ''' Argument for a process that aufx starts once and then clears, so an empty string means
+    ''' Argument for a process that tm1Sec창닫기_Tick starts once and then clears, so an empty string means
     ''' nothing is waiting.
     ''' </summary>
     Dim audo As String
@@ -149,7 +149,7 @@ Partial Public Class XMEMO_editNew
 #End Region
 
 #Region " EVENT - SUB - FUNCTION "
-    Private Sub aufs(ByVal sender As Object, ByVal e As EventArgs) Handles tb발신문자.DoubleClick
+    Private Sub tb발신문자_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles tb발신문자.DoubleClick
         aude = True
     End Sub
 
@@ -157,7 +157,7 @@ Partial Public Class XMEMO_editNew
     ''' Plain Enter sends through auhd. Shift+Enter returns early and leaves the key to the text
     ''' box.
     ''' </summary>
-    Private Sub auft(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tb발신문자.KeyDown
+    Private Sub tb발신문자_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tb발신문자.KeyDown
         If e.KeyCode <> Keys.Enter Then Return
         If e.Shift = True Then Return
         bt전송_Click(sender, e)
@@ -217,7 +217,7 @@ Partial Public Class XMEMO_editNew
         lb덧글_종료.ForeColor = newColor
     End Sub
 
-    Private Sub aufw(ByVal sender As Object, ByVal e As EventArgs) Handles TrackBar1.ValueChanged
+    Private Sub TrackBar1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TrackBar1.ValueChanged
         If auei = False Then Return
         ' The track bar value is a percentage, so 80 gives an opacity of 0.8.
         Me.Opacity = TrackBar1.Value / 100
@@ -228,7 +228,7 @@ Partial Public Class XMEMO_editNew
     ''' Does nothing while config.x절전모드 is True. Otherwise it starts any queued process once,
     ''' clearing audo, then closes if aucy is set.
     ''' </summary>
-    Private Sub aufx(ByVal sender As Object, ByVal e As EventArgs) Handles tm1Sec창닫기.Tick
+    Private Sub tm1Sec창닫기_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tm1Sec창닫기.Tick
         If config.x절전모드 = True Then Return
         If auei = True Then
             If audo <> "" Then
@@ -304,7 +304,7 @@ Partial Public Class XMEMO_editNew
         End Try
     End Sub
 
-    Private Sub augb(ByVal sender As Object, ByVal e As EventArgs) Handles ctm본문글씨체.Click
+    Private Sub ctm본문글씨체_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm본문글씨체.Click
         Dim dd As New FontDialog
         If dd.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
             tb본문.Font = dd.Font
@@ -317,7 +317,7 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' Saves the comment font to config and sets aucz instead of changing this window directly.
     ''' </summary>
-    Private Sub augc(ByVal sender As Object, ByVal e As EventArgs) Handles ctm덧글글씨체.Click
+    Private Sub ctm덧글글씨체_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm덧글글씨체.Click
         Dim dd As New FontDialog
         If dd.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
             util.cfg(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812108), util.F폰트문자열생성(dd.Font))
@@ -325,7 +325,7 @@ Partial Public Class XMEMO_editNew
         End If
     End Sub
 
-    Private Sub augd(ByVal sender As Object, ByVal e As EventArgs) Handles ctm본문_바탕색.Click
+    Private Sub ctm본문_바탕색_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm본문_바탕색.Click
         Dim dd As New ColorDialog
         dd.FullOpen = True '원색바탕전체사용
         dd.AnyColor = True '사용자색깔사용가능
@@ -335,7 +335,7 @@ Partial Public Class XMEMO_editNew
         End If
     End Sub
 
-    Private Sub auge(ByVal sender As Object, ByVal e As EventArgs) Handles ctm덧글바탕색상.Click
+    Private Sub ctm덧글바탕색상_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm덧글바탕색상.Click
         Dim dd As New ColorDialog
         dd.FullOpen = True '원색바탕전체사용
         dd.AnyColor = True '사용자색깔사용가능
@@ -348,7 +348,7 @@ Partial Public Class XMEMO_editNew
         End If
     End Sub
 
-    Private Sub augf(ByVal sender As Object, ByVal e As EventArgs) Handles ctm본문_글씨색.Click
+    Private Sub ctm본문_글씨색_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm본문_글씨색.Click
 
         Dim dd As New ColorDialog
         dd.FullOpen = True '원색바탕전체사용
@@ -386,7 +386,7 @@ Partial Public Class XMEMO_editNew
         Next
     End Sub
 
-    Private Sub augh(ByVal sender As Object, ByVal e As EventArgs) Handles ctm내덧글색상.Click
+    Private Sub ctm내덧글색상_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm내덧글색상.Click
         Dim dd As New ColorDialog
         dd.FullOpen = True '원색바탕전체사용
         dd.AnyColor = True '사용자색깔사용가능
@@ -400,10 +400,10 @@ Partial Public Class XMEMO_editNew
     End Sub
 
     ''' <summary>
-    ''' Layout only. Click handlers and augl change Checked, so setting it from code updates the
+    ''' Layout only. Click handlers and ctm화면고정_Click change Checked, so setting it from code updates the
     ''' layout without marking the memo as changed.
     ''' </summary>
-    Private Sub augi(ByVal sender As Object, ByVal e As EventArgs) Handles ctm간단한화면.CheckedChanged
+    Private Sub ctm간단한화면_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ctm간단한화면.CheckedChanged
         If ctm간단한화면.Checked Then
             pn콘트롤탑.Visible = False
             pn콘트롤바틈.Visible = False
@@ -413,7 +413,7 @@ Partial Public Class XMEMO_editNew
         End If
     End Sub
 
-    Private Sub augj(ByVal sender As Object, ByVal e As EventArgs) Handles ctm간단한화면.Click
+    Private Sub ctm간단한화면_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm간단한화면.Click
         ctm간단한화면.Checked = Not ctm간단한화면.Checked
         aufy(True, False)
     End Sub
@@ -422,7 +422,7 @@ Partial Public Class XMEMO_editNew
     ''' A pinned window has no border or title bar, so the close labels are shown instead. TopMost
     ''' changes here only for a memo with autokey &gt; 0.
     ''' </summary>
-    Private Sub augk(ByVal sender As Object, ByVal e As EventArgs) Handles ctm화면고정.CheckedChanged
+    Private Sub ctm화면고정_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ctm화면고정.CheckedChanged
         If ctm화면고정.Checked Then
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             lb덧글_종료.Visible = True
@@ -436,14 +436,14 @@ Partial Public Class XMEMO_editNew
         End If
     End Sub
 
-    Private Sub augl(ByVal sender As Object, ByVal e As EventArgs) Handles ctm화면고정.Click
+    Private Sub ctm화면고정_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm화면고정.Click
         ' auhi is checked only when turning pinning on. Turning it off always goes ahead.
         If ctm화면고정.Checked = False Then '고정상태가 아닐대
             If auhi() = False Then Return '사용할수 있는 지 체크
         End If
         ctm화면고정.Checked = Not ctm화면고정.Checked
-        ' Pinning turns scrollbars off and compact view on, and these property changes raise augp
-        ' and augi to apply them.
+        ' Pinning turns scrollbars off and compact view on, and these property changes raise ctm스크롤바_CheckedChanged
+        ' and ctm간단한화면_CheckedChanged to apply them.
         If ctm화면고정.Checked Then
             ctm스크롤바.Checked = False
             ctm간단한화면.Checked = True
@@ -451,29 +451,29 @@ Partial Public Class XMEMO_editNew
         Me.TopMost = ctm화면고정.Checked
     End Sub
 
-    Private Sub augm(ByVal sender As Object, ByVal e As EventArgs) Handles 종료XToolStripMenuItem.Click
+    Private Sub 종료XToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 종료XToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub augn(ByVal sender As Object, ByVal e As EventArgs) Handles ctm창최소화.Click
+    Private Sub ctm창최소화_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm창최소화.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
     ''' <summary>
     ''' Menu save takes the same path as the save button handler, bt본문저장_Click.
     ''' </summary>
-    Private Sub augo(ByVal sender As Object, ByVal e As EventArgs) Handles 저장ToolStripMenuItem.Click
+    Private Sub 저장ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 저장ToolStripMenuItem.Click
         bt본문저장_Click(sender, e)
     End Sub
 
-    Private Sub augp(ByVal sender As Object, ByVal e As EventArgs) Handles ctm스크롤바.CheckedChanged
+    Private Sub ctm스크롤바_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ctm스크롤바.CheckedChanged
         If ctm스크롤바.Checked Then
             tb본문.ScrollBars = RichTextBoxScrollBars.Vertical
         Else
             tb본문.ScrollBars = RichTextBoxScrollBars.None
         End If
     End Sub
-    Private Sub augq(ByVal sender As Object, ByVal e As EventArgs) Handles ctm스크롤바.Click
+    Private Sub ctm스크롤바_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm스크롤바.Click
         ctm스크롤바.Checked = Not ctm스크롤바.Checked
         aufy(True, False)
     End Sub
@@ -481,7 +481,7 @@ Partial Public Class XMEMO_editNew
     ''' Four menu items share this handler. It removes one marker string from the shared-user list
     ''' with util.STRT, then cuts the result to Length - 1 characters before showing it.
     ''' </summary>
-    Private Sub augr(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm본문_공개사용자표시.Click, ctm덧글_공개사용자표시.Click, ctm덧글_공개사용자표시2.Click, ctm본문_공개사용자표시2.Click
+    Private Sub ctm본문_공개사용자표시_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm본문_공개사용자표시.Click, ctm덧글_공개사용자표시.Click, ctm덧글_공개사용자표시2.Click, ctm본문_공개사용자표시2.Click
         If Me.p선택된사용자.Trim.Length = 0 Then
             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812226), MsgBoxStyle.Information, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812252))
         Else

@@ -77,7 +77,7 @@ Partial Public Class XMEMO_editNew
         End If
         ' Runs the screen-pin handler with the same sender and args, so one click changes both
         ' settings.
-        augl(sender, e)
+        ctm화면고정_Click(sender, e)
     End Sub
 
 

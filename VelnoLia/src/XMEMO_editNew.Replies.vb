@@ -200,7 +200,7 @@ Partial Public Class XMEMO_editNew
         End If
     End Sub
 
-    Private Sub aufm(ByVal sender As Object, ByVal e As EventArgs) Handles pb사진보기.Click
+    Private Sub pb사진보기_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pb사진보기.Click
         aufk()
     End Sub
 
@@ -406,11 +406,11 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' The menu item runs the same handler as the reply button.
     ''' </summary>
-    Private Sub aufo(ByVal sender As Object, ByVal e As EventArgs) Handles ctm대화창보기.Click
-        aufp(sender, e)
+    Private Sub ctm대화창보기_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm대화창보기.Click
+        bt덧글보기_Click(sender, e)
     End Sub
 
-    Private Sub aufp(ByVal sender As Object, ByVal e As EventArgs) Handles bt덧글보기.Click
+    Private Sub bt덧글보기_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt덧글보기.Click
         If autokey = 0 Then
             Return
         End If
@@ -422,7 +422,7 @@ Partial Public Class XMEMO_editNew
     ''' Ticks are skipped in config.x절전모드. auel is set before the thread starts, so a quick next
     ''' tick already sees the refresh as busy. aujp receives True.
     ''' </summary>
-    Private Sub aufq(ByVal sender As Object, ByVal e As EventArgs) Handles tm덧글갱신.Tick
+    Private Sub tm덧글갱신_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tm덧글갱신.Tick
         If config.x절전모드 Then
             Return
         End If
