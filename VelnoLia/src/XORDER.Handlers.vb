@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class XORDER
     Inherits System.Windows.Forms.Form
 
-    Private Sub auvd(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt삭제.Click
+    Private Sub bt삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt삭제.Click
 
         Dim ar As New System.Collections.ArrayList
         Dim iROW, 대출금, 잔액미수금 As Integer
@@ -76,7 +76,7 @@ Partial Public Class XORDER
 
     End Sub
 
-    Private Sub auve(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt인쇄.Click
+    Private Sub bt인쇄_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt인쇄.Click
 
         ' An open BALJU form is reused when F폼존재 finds it under the title for WORK (1 gives
         ' ON_LINE주문, any other value gives 주문수정); otherwise a new one is built with WORK.
@@ -117,7 +117,7 @@ Partial Public Class XORDER
 
     End Sub
 
-    Private Sub auvg(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub XORDER_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyCode
             Case Keys.Escape
@@ -128,11 +128,11 @@ Partial Public Class XORDER
 
     End Sub
 
-    Private Sub auvh(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt읽기.Click
+    Private Sub bt읽기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt읽기.Click
         auur() : auut("")
     End Sub
 
-    Private Sub auvi(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt공란삭제.Click
+    Private Sub bt공란삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt공란삭제.Click
 
         If MsgBox("원장에서 표시없는 주문번호(송장)를 삭제 처리합니다", MsgBoxStyle.YesNo, autm & "번호삭제") = MsgBoxResult.No Then
             Exit Sub
@@ -152,7 +152,7 @@ Partial Public Class XORDER
     End Sub
 
     '강제완료 2011-10-01
-    Private Sub auvj(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm강제완료번호일괄.Click
+    Private Sub ctm강제완료번호일괄_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm강제완료번호일괄.Click
 
         Dim ocmd As OleDb.OleDbCommand
         Dim oconn As OleDb.OleDbConnection
@@ -183,7 +183,7 @@ Partial Public Class XORDER
 
     End Sub
 
-    Private Sub auvk(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm강제완료라인별.Click
+    Private Sub ctm강제완료라인별_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm강제완료라인별.Click
 
         Dim iROW As System.Collections.ArrayList
         Dim 강제완료수 As Integer
@@ -239,7 +239,7 @@ Partial Public Class XORDER
     End Sub
 
 
-    Private Sub auvl(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles fp.CellClick
+    Private Sub fp_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles fp.CellClick
         Dim i As Integer
 
         '헤더 클릭하면 전체선택 토글
@@ -296,14 +296,14 @@ Partial Public Class XORDER
     End Sub
 
     '전표숨기기
-    Private Sub auvm(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm완료된내역숨기기.Click
+    Private Sub ctm완료된내역숨기기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm완료된내역숨기기.Click
         ' The menu check state is the switch that the reload reads to hide completed entries.
         ctm완료된내역숨기기.Checked = Not ctm완료된내역숨기기.Checked
         auur() : auut("")
     End Sub
 
     '송장이 달린거
-    Private Sub auvn(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm전표에서다시불러오기.Click
+    Private Sub ctm전표에서다시불러오기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm전표에서다시불러오기.Click
         Dim i, r As Integer
         Dim 출고처 As String
         Dim oconn As OleDbConnection

@@ -12,7 +12,7 @@ Partial Public Class XORDER
     Private autm As String
     Private autn As String
     ''' <summary>
-    ''' autv becomes True only after the first auur call in Load, immediately before auuv runs, so
+    ''' autv becomes True only after the first auur call in Load, immediately before bt검색_Click runs, so
     ''' it stays False during that first listing.
     ''' </summary>
     Private autv As Boolean
@@ -177,12 +177,12 @@ Partial Public Class XORDER
 
         ' The required order is to select a sort entry, restore the saved layout (auuq: it may pick
         ' another sort entry, the dates and the options auur lists by), list with auur, raise autv,
-        ' and then run auuv with the Load arguments.
+        ' and then run bt검색_Click with the Load arguments.
         Me.cb정렬.SelectedIndex = 0
         Me.auuq()
         Me.auur()
         Me.autv = True
-        Me.auuv(sender, e)
+        Me.bt검색_Click(sender, e)
         Me.bt인쇄.Text = CustomStr(27594) & Me.autm & CustomStr(27606)
 
         ' tm온라인주문신청_Tick is called once directly here, before the timer starts, so the first

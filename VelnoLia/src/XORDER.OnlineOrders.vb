@@ -354,7 +354,7 @@ Partial Public Class XORDER
             MsgBox(ex.Message)
         End Try
     End Sub
-    Private Sub auwb(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb온라인수주.SelectedIndexChanged
+    Private Sub cb온라인수주_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb온라인수주.SelectedIndexChanged
         ' The handler does nothing unless autv is True; otherwise it calls auur and then auut with
         ' an empty string, in that order.
         If Not autv Then Exit Sub

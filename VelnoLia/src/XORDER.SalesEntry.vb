@@ -4,7 +4,7 @@ Partial Public Class XORDER
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub auwc(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm적요수정.Click
+    Private Sub ctm적요수정_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm적요수정.Click
         If config.ChkPass(9000127, 26, "") = False Then Call util.SIGN(9000125, 2, 9000101, True, False, True)
         Dim i As Integer
         Dim j As Integer
@@ -74,7 +74,7 @@ Partial Public Class XORDER
         End If
     End Sub
 
-    Private Sub auwd(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm거래처수정.Click
+    Private Sub ctm거래처수정_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm거래처수정.Click
         Dim tmcmd As OleDbCommand, Db As OleDbConnection, xcrow As XBROW, R As Integer, nSerial As Integer, nTempSerial As Integer
         Dim i As Integer, nSdate As String
         Dim retArr() As String, strSQL As String, nSn As String, nSName As String
@@ -130,13 +130,13 @@ Partial Public Class XORDER
         Finally
             Db.Close()
         End Try
-        ' auvh gets the menu's sender and e, and runs whether or not an update failed.
-        auvh(sender, e)
+        ' bt읽기_Click gets the menu's sender and e, and runs whether or not an update failed.
+        bt읽기_Click(sender, e)
         MsgBox(9000289, MsgBoxStyle.OkOnly)
 
     End Sub
 
-    Private Sub auwe(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm검색기간기억.Click
+    Private Sub ctm검색기간기억_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm검색기간기억.Click
         ctm검색기간기억.Checked = Not ctm검색기간기억.Checked
     End Sub
 
@@ -145,7 +145,7 @@ Partial Public Class XORDER
     ''' the clicked item's Text is checked. If two items share a caption, the first matching one
     ''' wins.
     ''' </summary>
-    Private Sub auwf(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm온라인주문신청알림0.Click, ctm온라인주문신청알림1.Click, ctm온라인주문신청알림2.Click
+    Private Sub ctm온라인주문신청알림0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm온라인주문신청알림0.Click, ctm온라인주문신청알림1.Click, ctm온라인주문신청알림2.Click
         ctm온라인주문신청알림0.Checked = False
         ctm온라인주문신청알림1.Checked = False
         ctm온라인주문신청알림2.Checked = False

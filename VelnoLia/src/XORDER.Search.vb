@@ -59,7 +59,7 @@ Partial Public Class XORDER
     ''' match. In per-order mode, the two date choices filter the per-order list instead of
     ''' searching.
     ''' </summary>
-    Private Sub auuv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
+    Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
         Dim Find행 As Integer
         Dim collabel As String
         Dim nCount As Integer
@@ -159,10 +159,10 @@ Partial Public Class XORDER
     ''' <summary>
     ''' KeyValue 13 is Enter, which runs the same search as the search button.
     ''' </summary>
-    Private Sub auuw(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        If e.KeyValue = 13 Then auuv(sender, e)
+    Private Sub tb검색_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
+        If e.KeyValue = 13 Then bt검색_Click(sender, e)
     End Sub
-    Private Sub auux(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt종료.Click
+    Private Sub bt종료_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt종료.Click
         ' When the button reads 복구, it re-enables the edit buttons, the search group and the grid
         ' and changes its caption back to 종료. Otherwise it closes the form.
         If bt종료.Text = "복구" Then
@@ -179,7 +179,7 @@ Partial Public Class XORDER
     ''' Re-sorts the whole sheet in ascending order on up to three keys, compared with the default
     ''' comparer. Choices 7 and 8 hand over to the search handler instead.
     ''' </summary>
-    Private Sub auuy(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb정렬.SelectedIndexChanged
+    Private Sub cb정렬_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb정렬.SelectedIndexChanged
         Dim nRow As Integer
         Dim strsort() As FarPoint.Win.Spread.SortInfo
         ' Changes of sort choice are ignored until autv is True.
@@ -219,11 +219,11 @@ Partial Public Class XORDER
                 ' The cursor is restored first because the search handler sets the wait cursor
                 ' itself.
                 Me.Cursor = Cursors.Arrow
-                auuv(sender, e)
+                bt검색_Click(sender, e)
                 Exit Sub
             Case 8 '입고일
                 Me.Cursor = Cursors.Arrow
-                auuv(sender, e)
+                bt검색_Click(sender, e)
                 Exit Sub
         End Select
         ' Unhides every per-order row, which undoes any date filter applied by the search handler.
@@ -238,13 +238,13 @@ Partial Public Class XORDER
         End If
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub auuz(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
+    Private Sub fp_EnterCell(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
         Dim nRow As Integer
         nRow = fpS.ActiveRowIndex
     End Sub
-    Private Sub auva(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.SelectionChangedEventArgs) Handles fp.SelectionChanged
+    Private Sub fp_SelectionChanged(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.SelectionChangedEventArgs) Handles fp.SelectionChanged
     End Sub
-    Private Sub auvb(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt추가.Click
+    Private Sub bt추가_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt추가.Click
         ' The online-order timer is stopped while the modal dialog is open and restarted
         ' afterwards, whether or not the dialog was confirmed.
         tm온라인주문신청.Stop()
@@ -283,7 +283,7 @@ Partial Public Class XORDER
     ''' Works like the add handler but opens the dialog in edit mode. In per-order mode it locks the
     ''' header fields without pre-filling them.
     ''' </summary>
-    Private Sub auvc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt수정.Click
+    Private Sub bt수정_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt수정.Click
         tm온라인주문신청.Stop()
         Dim Item As XORDERedit
         Item = New XORDERedit

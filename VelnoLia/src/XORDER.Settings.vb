@@ -290,7 +290,7 @@ Partial Public Class XORDER
                     auuu(auub.DefaultView(i), i)
                 Next
                 ' Runs after every row is filled, called with placeholder sender and arguments.
-                auuy(New Object, New System.EventArgs)
+                cb정렬_SelectedIndexChanged(New Object, New System.EventArgs)
 
                 If fpS.RowCount > 0 Then
                     ' When autx is -1 and auty is set, the code searches for the row whose column

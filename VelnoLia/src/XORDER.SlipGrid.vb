@@ -98,7 +98,7 @@ Partial Public Class XORDER
         bt매출등록.Enabled = ck건별조회.Checked
         ' Keeps the panel at least 50 pixels high, so a collapsed panel becomes visible again.
         If Panel1.Height < 50 Then Panel1.Height = 50
-        auuv(sender, e)
+        bt검색_Click(sender, e)
     End Sub
 
     Private Sub FpGTIT_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles FpGTIT.ButtonClicked
