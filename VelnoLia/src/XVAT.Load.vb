@@ -22,7 +22,7 @@ Partial Public Class XVAT
     ''' <summary>
     ''' Runs after the window has closed and disposes the Fp매출 spread control.
     ''' </summary>
-    Private Sub avka(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub XVAT_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Fp매출.Dispose()
     End Sub
 
@@ -30,7 +30,7 @@ Partial Public Class XVAT
     ''' Runs only while avjx holds text. It selects the first sort option, puts avjx in the search
     ''' box and runs the search (A라인찾기). It then clears avjx, so the search happens once per value.
     ''' </summary>
-    Private Sub avkb(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub XVAT_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If avjx <> "" Then
             cb정렬.SelectedIndex = 0
             tb검색.Text = avjx
@@ -42,7 +42,7 @@ Partial Public Class XVAT
     ''' <summary>
     ''' Nothing is saved when e6EgGHlmH(21048) returns True.
     ''' </summary>
-    Private Sub avkc(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub XVAT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(21048) Then
         Else
@@ -95,7 +95,7 @@ Partial Public Class XVAT
     ''' <summary>
     ''' Load handler. It does nothing when e6EgGHlmH(21052) returns True.
     ''' </summary>
-    Private Sub avkd(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub XVAT_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(21052) Then
             Exit Sub

@@ -9,8 +9,8 @@ Partial Public Class XVAT
     Private avhe As Integer
     Private avhf As String
     ''' <summary>
-    ''' Prefix text that avkn sets on each sales/purchases switch. avkl puts it in the sheet title
-    ''' and avkn puts it in the tab caption, so avkn must run before avkl.
+    ''' Prefix text that rd매출_CheckedChanged sets on each sales/purchases switch. avkl puts it in the sheet title
+    ''' and rd매출_CheckedChanged puts it in the tab caption, so rd매출_CheckedChanged must run before avkl.
     ''' </summary>
     Private avic As String
     ''' <summary>
@@ -260,7 +260,7 @@ Partial Public Class XVAT
     ''' One switch changes Checked on both radio buttons and raises the event on each, so this
     ''' handler can run twice per switch. Both runs read rd매출.Checked and so set the same state.
     ''' </summary>
-    Private Sub avkn(ByVal sender As Object, ByVal e As EventArgs) Handles rd매출.CheckedChanged, rd매입.CheckedChanged
+    Private Sub rd매출_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rd매출.CheckedChanged, rd매입.CheckedChanged
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21092) Then
             Return
         End If
