@@ -15,7 +15,7 @@ Partial Public Class VATMULTI
     ''' row with 200 give 300. c_tecs is always replaced by a new table, which is filled only when
     ''' the card-ledger checkbox combination holds; otherwise it stays empty with no columns.
     ''' </summary>
-    Private Function aplm(ByVal a As OleDbConnection, ByRef c_tecs As DataTable) As DataTable
+    Private Function F기간자료읽기(ByVal a As OleDbConnection, ByRef c_tecs As DataTable) As DataTable
         Dim d04 As String = DTOC4(dt1.Value, False)
         Dim d05 As String = DTOC4(dt2.Value, False)
         Dim a_hdr As String = DTOC4(dt1.Value, False) + "-" + DTOC4(dt2.Value, False)
@@ -49,7 +49,7 @@ Partial Public Class VATMULTI
         Dim c_sheet As New DataTable
         adt.Fill(c_sheet)
         c_tecs = New DataTable
-        ' This four-checkbox test is repeated in apln. Card rows are fetched and later added only
+        ' This four-checkbox test is repeated in F공급가세액합계. Card rows are fetched and later added only
         ' when both tests agree.
         If ck카드장부포함.Checked = True And _
              ck품목별합산처리.Checked = False And _
@@ -79,7 +79,7 @@ Partial Public Class VATMULTI
     ''' the VAT total. When the card condition holds, matching rows of bb are added to those totals.
     ''' kp is also an input: a non-zero value on entry forces the non-zero VAT filter.
     ''' </summary>
-    Private Function apln(ByVal aa As DataTable, _
+    Private Function F공급가세액합계(ByVal aa As DataTable, _
                           ByVal bb As DataTable,
                           ByVal a_str As String, ByVal an As Integer, ByVal a_cst As String, ByVal a_sname As String,
                           ByVal sort_order As Integer, ByRef rr As Decimal, ByRef kp As Decimal, ByRef is_rec As Boolean,

@@ -15,7 +15,7 @@ Partial Public Class VATMULTI
     ''' <summary>
     ''' Handles the search button. It loads sales records for each year in the range and merges them
     ''' into one sheet row per key from F키. It then splits the amounts into supply and tax, asks
-    ''' apln for each row's issue state, and drops the rows the view options hide. Finally it totals
+    ''' F공급가세액합계 for each row's issue state, and drops the rows the view options hide. Finally it totals
     ''' what is left and attaches note lists. Every step writes to FpS, so the order of the steps
     ''' matters.
     ''' </summary>
@@ -333,19 +333,19 @@ Partial Public Class VATMULTI
         Dim 기타한줄 As String = util.cfgRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478124), "", "")
         Dim recent_vat신고방법년도 As Integer = 0
 
-        ' dtReg is built once for the search and passed to apln for every row.
-        Dim dtReg As DataTable = aplm(cn, dtTemp)
+        ' dtReg is built once for the search and passed to F공급가세액합계 for every row.
+        Dim dtReg As DataTable = F기간자료읽기(cn, dtTemp)
 
         p = 0
         ' The second pass over the merged rows formats the amounts and sets the row type. It then
-        ' asks apln whether an invoice exists and fills the issue-state columns from its answer.
+        ' asks F공급가세액합계 whether an invoice exists and fills the issue-state columns from its answer.
         ' The loop condition re-reads RowCount on every pass.
         Do While p <= FpS.RowCount - 1
             작성일 = FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478148), True, True)).Text
             거래키 = FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478158), True, True)).Text
             gcode = FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478170), True, True)).Text
             ' bun and seq come from the cells, so they reflect the first record of the row. A seq
-            ' of 0 changes which apln mode is used below.
+            ' of 0 changes which F공급가세액합계 mode is used below.
             bun = CInt(FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478182), True, True)).Value)
             seq = CInt(util.drVAL(FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478194), True, True)).Text, True))
             신고년도 = CInt(util.drVAL(FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478206), True, True)).Text, True))
@@ -381,13 +381,13 @@ Partial Public Class VATMULTI
                 FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478406), True, True)).Text = "매출"
             End If
 
-            ' e2 and e3 start as this row's supply and tax, and they are what apln and F미발행분처리
+            ' e2 and e3 start as this row's supply and tax, and they are what F공급가세액합계 and F미발행분처리
             ' receive.
             e2 = apih
             e3 = apii
 
             ' Aptable, 사업장번호 and Checked are reset for each row, so nothing from the previous row
-            ' carries into the lookup. Checked is read after apln returns.
+            ' carries into the lookup. Checked is read after F공급가세액합계 returns.
             Aptable = New DataTable
             사업장번호 = ""
             Checked = False
@@ -395,23 +395,23 @@ Partial Public Class VATMULTI
             '사원별 집계
             If ck사원별집계.Checked Then
                 사업장번호 = FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478422), True, True)).Text
-                ' apln runs in one of four modes chosen here: -3 for per-employee totals, with the
+                ' F공급가세액합계 runs in one of four modes chosen here: -3 for per-employee totals, with the
                 ' business number taken from the row; -2 when the row has no sequence; -1 with the
                 ' date picked in dt발행일 in place of the row's date; or else the row's own seq.
-                Aptable = apln(dtReg, dtTemp, 작성일, bun, 거래키, 사업장번호, -3, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
+                Aptable = F공급가세액합계(dtReg, dtTemp, 작성일, bun, 거래키, 사업장번호, -3, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
             Else
                 If seq = 0 Then
-                    Aptable = apln(dtReg, dtTemp, 작성일, bun, 거래키, 사업장번호, -2, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
+                    Aptable = F공급가세액합계(dtReg, dtTemp, 작성일, bun, 거래키, 사업장번호, -2, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
                 Else
                     If ck작성일지정.Checked Then
-                        Aptable = apln(dtReg, dtTemp, util.DTOC4(dt발행일.Value, False), bun, 거래키, 사업장번호, -1, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
+                        Aptable = F공급가세액합계(dtReg, dtTemp, util.DTOC4(dt발행일.Value, False), bun, 거래키, 사업장번호, -1, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
                     Else
-                        Aptable = apln(dtReg, dtTemp, 작성일, bun, 거래키, 사업장번호, seq, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
+                        Aptable = F공급가세액합계(dtReg, dtTemp, 작성일, bun, 거래키, 사업장번호, seq, e2, e3, Checked, True, rd사업번호.Checked, gcode, rd관리코드.Checked)
                     End If
                 End If
             End If
 
-            ' No row from apln means no invoice was found. The issue cells are cleared, and the
+            ' No row from F공급가세액합계 means no invoice was found. The issue cells are cleared, and the
             ' supplier text comes from VatUtil.sv공급자대체 with the row's report year, or with 0 when
             ' that year is not positive.
             If Aptable.Rows.Count = 0 Then
@@ -427,7 +427,7 @@ Partial Public Class VATMULTI
                 FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478532), True, True)).Text = ""
                 FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478556), True, True)).Text = ""
                 ' The row is marked "미발행", unticked and passed to F미발행분처리 with its amounts only
-                ' when Checked is True after apln.
+                ' when Checked is True after F공급가세액합계.
                 If Checked Then
                     FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478580), True, True)).ForeColor = Black
                     FpS.Cells(p, apjo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478588), True, True)).Text = "미발행"
