@@ -43,9 +43,9 @@ Partial Public Class WONJANG
         ' lists) by the same index. Each of those lists must hold at least arwu.Count items, or
         ' Item throws ArgumentOutOfRangeException.
         For i = 0 To arwu.Count - 1 Step 1
-            ' asfk(i) runs for every index before any per-row value is read. arvz, arvt, arvo and
+            ' F현재행읽기(i) runs for every index before any per-row value is read. arvz, arvt, arvo and
             ' arwe are only used after this call.
-            Call asfk(i)
+            Call F현재행읽기(i)
 
             sWORK = arxr.Item(i)
             ' With Or, both comparisons are always evaluated. That does no harm here, because both
@@ -142,7 +142,7 @@ Partial Public Class WONJANG
         aFileStream = New IO.FileStream(CStr(sFILENAME), IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
         Dim objWriter As New System.IO.StreamWriter(CType(aFileStream, IO.Stream), System.Text.Encoding.Default)
         For i = 0 To arwu.Count - 1 Step 1
-            Call asfk(i)
+            Call F현재행읽기(i)
 
             sWORK = arxr.Item(i)
             ' All seven locals are String, because a VB.NET Dim list with one trailing As clause
@@ -307,7 +307,7 @@ Partial Public Class WONJANG
         aFileStream = New IO.FileStream(CStr(sFILENAME), IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
         Dim objWriter As New System.IO.StreamWriter(CType(aFileStream, IO.Stream), System.Text.Encoding.Default)
         For i = 0 To arwu.Count - 1 Step 1
-            Call asfk(i)
+            Call F현재행읽기(i)
 
             sWORK = arxr.Item(i)
             Dim osJIMIN0, osSANG0, osJUYO0, osSURYANG0, osDAJENGNAME0, osDAJENGGUBUN0, osBIGO0 As String

@@ -29,10 +29,10 @@ Partial Public Class WONJANG
         ascw.DefaultView.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620008) & CStr(field.QQTIN.QQTIN_ST) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620080) & CStr(field.QQTIN.QQTIN_EN)
 
 
-        ' When no row is in range, aser(False) runs and the arrow cursor is restored before
+        ' When no row is in range, F작업중설정(False) runs and the arrow cursor is restored before
         ' leaving; the same exit is used when nothing survives the checks below.
         If ascw.DefaultView.Count = 0 Then
-            aser(False) : Cursor = System.Windows.Forms.Cursors.Arrow : Exit Sub
+            F작업중설정(False) : Cursor = System.Windows.Forms.Cursors.Arrow : Exit Sub
         End If
 
         ' Opened only after rows are known to exist. The same connection serves the CDatePrice
@@ -40,7 +40,7 @@ Partial Public Class WONJANG
         asde = New OleDbConnection(config.ConnStr)
         asde.Open()
 
-        ' ascf receives the open connection plus asak and asal, and it is passed to asfe for each
+        ' ascf receives the open connection plus asak and asal, and it is passed to F원가마진계산 for each
         ' kept row, so it must be created before the loop.
         ascf = New CDatePrice(asde, asak, asal)
 
@@ -271,9 +271,9 @@ Partial Public Class WONJANG
                         End If
                     Next
 
-                    ' asdj and asdk are read into the line right after this call, so asfe must run
+                    ' asdj and asdk are read into the line right after this call, so F원가마진계산 must run
                     ' before ED_LINE is built.
-                    asfe(ascf, arvo, arvx, arvz, QQIN_PART, arwe, arwg, arwh, arwk, asdn, asdj, asdk, True)
+                    F원가마진계산(ascf, arvo, arvx, arvz, QQIN_PART, arwe, arwg, arwh, arwk, asdn, asdj, asdk, True)
 
                     ' The order of the pieces here fixes the token positions read back after the
                     ' split. Tokens 1 to 3 form the group key, token 7 is summed, and tokens 5, 6
@@ -313,7 +313,7 @@ Partial Public Class WONJANG
         asde.Close()
 
         If Dlst.Count = 0 Then
-            aser(False) : Cursor = System.Windows.Forms.Cursors.Arrow : Exit Sub
+            F작업중설정(False) : Cursor = System.Windows.Forms.Cursors.Arrow : Exit Sub
         End If
 
         ' Sorting the whole strings places lines with the same leading tokens next to each other,

@@ -10,11 +10,11 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
 
 #Region " 내부 변수 "
     ''' <summary>
-    ''' Adds the current line's values into running totals, so asfk must already have loaded arwh,
+    ''' Adds the current line's values into running totals, so F현재행읽기 must already have loaded arwh,
     ''' arwi, arwe and arvz for that line. Every call adds to the totals and nothing here resets
     ''' them.
     ''' </summary>
-    Private Sub asfd()
+    Private Sub F합계누적()
         asbg += arwh : asbh += arwi : asaz += arwh : asba += arwi
         asbj += arwe : asbc += arwe : asbq += arwe
         asbn += arwh : asbp += arwi
@@ -37,7 +37,7 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' When the work is skipped, or the trade kind is not listed, margin and marginRate become zero
     ''' and cost keeps whatever the caller passed in.
     ''' </summary>
-    Private Sub asfe(ByVal datePrice As CDatePrice, ByVal code As String, ByVal itemId As Integer, ByVal tradeKind As Integer, ByVal priceKind As Integer, ByVal qty As Decimal, ByVal price As Decimal, ByVal amount As Decimal, ByVal branch As Integer, ByRef cost As Decimal, _
+    Private Sub F원가마진계산(ByVal datePrice As CDatePrice, ByVal code As String, ByVal itemId As Integer, ByVal tradeKind As Integer, ByVal priceKind As Integer, ByVal qty As Decimal, ByVal price As Decimal, ByVal amount As Decimal, ByVal branch As Integer, ByRef cost As Decimal, _
             ByRef margin As Decimal, ByRef marginRate As Decimal, Optional ByVal forceCalc As Boolean = False)
         If forceCalc OrElse (util.HSCAN(ascl.spFIELD, "MISORIK") > -1 Or util.HSCAN(ascl.spFIELD, "MISORIK1") > -1 Or util.HSCAN(ascl.spFIELD, "MISORIK2") > -1) Then
             ' Only trade kinds 1, 3, 19 and 22 get a computed margin. Every other kind falls
@@ -255,10 +255,10 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
 
 
     ''' <summary>
-    ''' Loads entry index of the parallel arrays into the current-line fields read by asfd, asfe and
+    ''' Loads entry index of the parallel arrays into the current-line fields read by F합계누적, F원가마진계산 and
     ''' SNFIND. Every array must hold at least index + 1 entries.
     ''' </summary>
-    Private Sub asfk(ByVal index As Integer)
+    Private Sub F현재행읽기(ByVal index As Integer)
         arwk = arwy(index)
         arvo = CType(arwu(index), System.String)
         arwa = arxa(index)

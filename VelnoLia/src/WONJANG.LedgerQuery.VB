@@ -116,7 +116,7 @@ Partial Public Class WONJANG
             End If
             Select Case asay
                 Case 0
-                    aser(False)
+                    F작업중설정(False)
                     SIGN("최상위 계정을 연속조회 대상 계정에서 제외합니다", 2, "연속조회", True, False, True)
                     Cursor = Cursors.Arrow
                     Exit Sub
@@ -244,7 +244,7 @@ Partial Public Class WONJANG
             End If
 
             If sql컬럼합 = "" Then
-                aser(False)
+                F작업중설정(False)
                 Cursor = Cursors.Arrow
                 SIGN("조건이 아무 것도 없습니다", 2, "연속조회", True, False, True)
                 Exit Sub
@@ -302,7 +302,7 @@ Partial Public Class WONJANG
                     asdf.Fill(ascw)
                 Catch ex As Exception
                     asde.Close()
-                    aser(False)
+                    F작업중설정(False)
                     Cursor = Cursors.Arrow
                     MsgBox(ex.Message)
                     Exit Sub
@@ -321,7 +321,7 @@ Partial Public Class WONJANG
                 asdf.Fill(ascw)
             Catch ex As Exception
                 asde.Close()
-                aser(False)
+                F작업중설정(False)
                 Cursor = Cursors.Arrow
                 MsgBox(ex.Message)
                 Exit Sub
@@ -341,7 +341,7 @@ Partial Public Class WONJANG
                 Exit Sub
             ElseIf Not config.MAINWORK = "GEBIA" And cb출고대장_동일품명규격화.SelectedIndex = 2 Then
                 asde.Close()
-                asgi()
+                F처방명세서인쇄()
                 Cursor = Cursors.Arrow
                 Exit Sub
             ElseIf Not config.MAINWORK = "RINN" And cb출고대장_동일품명규격화.SelectedIndex = 3 Then
@@ -826,7 +826,7 @@ Partial Public Class WONJANG
 
         If arwu.Count = 0 Then
             asde.Close()
-            aser(False)
+            F작업중설정(False)
             If sqlCONDI외부 <> "" Then
                 MsgBox("전표작성수식에 맞는 전표조건을 조합할 수 없습니다." & vbCrLf & "① 다시 작성 요망", MsgBoxStyle.Information, "고급수식조건 오류")
             Else
@@ -838,19 +838,19 @@ Partial Public Class WONJANG
 
         If ck이력제.Checked AndAlso cb이력제.SelectedIndex = 2 Then
             asew(asde)
-            aser(False)
+            F작업중설정(False)
             Cursor = Cursors.Arrow
             Exit Sub
         ElseIf ck이력제.Checked AndAlso (cb이력제.SelectedIndex = 1 Or cb이력제.SelectedIndex = 6 Or cb이력제.SelectedIndex = 7) Then
 
         ElseIf ck이력제.Checked AndAlso cb이력제.SelectedIndex = 5 Then
             asev(asde)
-            aser(False)
+            F작업중설정(False)
             Cursor = Cursors.Arrow
             Exit Sub
         ElseIf ck이력제.Checked AndAlso cb이력제.SelectedIndex >= 3 AndAlso cb이력제.SelectedIndex <= 5 Then
             asex(asde)
-            aser(False)
+            F작업중설정(False)
             Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -1013,14 +1013,14 @@ Partial Public Class WONJANG
 
         While asbz <= arwu.Count - 1
             arwp += 1
-            asfk(asbz)
+            F현재행읽기(asbz)
 
             lgr.Add(arvo & drSTR(arvx, 6))
 
             ascl.fpS.RowCount += 1
             i = ascl.fpS.RowCount - 1
 
-            aseu(asde, i)
+            F원장행채우기(asde, i)
 
             asbz += 1
         End While

@@ -290,14 +290,14 @@ NEXTPROG:
         PARTSEL(False)
     End Sub
     Private Sub bt종료_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
-        ' The button caption set by aser tells the two states apart. The idle caption closes
+        ' The button caption set by F작업중설정 tells the two states apart. The idle caption closes
         ' the form. The running caption aborts the report thread and restores the idle
         ' controls.
         If bt종료.Text.Trim = foFOXA72 Then
             Me.Close()
         Else
             arwo.Abort()
-            aser(False)
+            F작업중설정(False)
         End If
     End Sub
 
@@ -356,7 +356,7 @@ NEXTPROG:
             lbTIME.Text = ToTIME(IX, False)
         End If
         If arwq Then
-            aser(False)
+            F작업중설정(False)
             If cfg숫자(foFOXA73, foFOXA74, "") = 0 Then ascl.MdiParent = n메인폼
             ascl.Show()
             ascl.WindowState = FormWindowState.Normal
@@ -375,7 +375,7 @@ NEXTPROG:
     ''' are locked. False restores the idle state. Both paths clear arwq, so a stale finish flag
     ''' cannot reopen the result form.
     ''' </summary>
-    Private Sub aser(ByVal a As Boolean)
+    Private Sub F작업중설정(ByVal a As Boolean)
         If DEVMOD Then GoTo NEXTPROG
         arwq = False
         Timer1.Enabled = a

@@ -132,10 +132,10 @@ Partial Public Class WONJANG
             End If
             drv = Nothing
         Next
-        ' An empty list resets the cursor, calls aser(False) and leaves without setting up the
+        ' An empty list resets the cursor, calls F작업중설정(False) and leaves without setting up the
         ' window.
         If 목록.Count = 0 Then
-            aser(False)
+            F작업중설정(False)
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If

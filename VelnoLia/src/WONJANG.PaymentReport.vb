@@ -35,10 +35,10 @@ Partial Public Class WONJANG
 		' it leaves in the view, so it must be set first.
 		ascw.DefaultView.RowFilter = "" & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624242) & "19" & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624314) & "22"
 		
-		' With no matching rows the form is reset through aser(False) and the cursor is restored;
+		' With no matching rows the form is reset through F작업중설정(False) and the cursor is restored;
 		' no connection is opened and nothing is drawn.
 		If ascw.DefaultView.Count = 0 Then
-			aser(False)
+			F작업중설정(False)
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
 			Exit Sub
 		End If
@@ -290,7 +290,7 @@ Partial Public Class WONJANG
 		asde.Close()
 		
 		If asgjary1.Count = 0 Then
-			aser(False)
+			F작업중설정(False)
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
 			Exit Sub
 		End If

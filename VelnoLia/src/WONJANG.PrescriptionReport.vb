@@ -13,7 +13,7 @@ Partial Public Class WONJANG
     Inherits System.Windows.Forms.Form
 
 	'처방명세서 인쇄
-    Private Sub asgi()
+    Private Sub F처방명세서인쇄()
 
         ' Locals for the whole report: the record loop, the yearly history lookups and the sheet
         ' fill all share these variables.
@@ -95,10 +95,10 @@ Partial Public Class WONJANG
                                     & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622296) & "22" _
                                     & ""
 
-        ' With no rows left after filtering, the form is reset through aser(False) and the method
+        ' With no rows left after filtering, the form is reset through F작업중설정(False) and the method
         ' leaves before a connection is opened.
         If ascw.DefaultView.Count = 0 Then
-            Call aser(False)
+            Call F작업중설정(False)
             Me.Cursor = Cursors.Arrow
             Return
         End If
@@ -347,7 +347,7 @@ Partial Public Class WONJANG
 
         ' If every row was rejected, the method leaves the same way as for an empty view.
         If as인쇄.Count = 0 Then
-            Call aser(False)
+            Call F작업중설정(False)
             Me.Cursor = Cursors.Arrow
             Return
         End If

@@ -78,7 +78,7 @@ Partial Public Class WONJANG
 		''지점목록 작성
 		arwt = ascg.JIGARR만들기(lst지점, arws, rd본사.Checked, rd지점.Checked, False)
 
-		aser(True)
+		F작업중설정(True)
 
 
 		ascl = New frmPRINT
@@ -145,7 +145,7 @@ Partial Public Class WONJANG
 			If asco = False And ascx.Rows.Count = 0 Then
 				asde.Close()
 
-				aser(False)
+				F작업중설정(False)
 				Me.Cursor = Cursors.Arrow
 				util.SIGN("거래처 목록을 구할수 없기때문에 해당범위 거래를 조사할수가 없습니다.", 2, "", True, False, True)
 				Return False
@@ -177,7 +177,7 @@ Partial Public Class WONJANG
 		If ascp = False And ascz.Rows.Count = 0 Then
 			asde.Close()
 
-			aser(False)
+			F작업중설정(False)
 			Me.Cursor = Cursors.Arrow
 			util.SIGN("사원 목록을 구할수 없기때문에 해당범위 거래를 조사할수가 없습니다.", 2, "", True, False, True)
 			Return False
@@ -220,7 +220,7 @@ Partial Public Class WONJANG
 		If ascy.Rows.Count = 0 Then
 			asde.Close()
 
-			aser(False)
+			F작업중설정(False)
 			Me.Cursor = Cursors.Arrow
 			util.SIGN("품목 목록을 구할수 없기때문에 해당범위 거래를 조사할수가 없습니다.", 2, "", True, False, True)
 			Return False

@@ -15,7 +15,7 @@ Partial Public Class WONJANG
     ''' with a format from config. The caller must add the target row before calling, because the
     ''' row is always taken as RowCount - 1.
     ''' </summary>
-    Private Sub asfc(ByVal index As Int32)
+    Private Sub F출력행채우기(ByVal index As Int32)
         Dim fieldName As String
         Dim col As Integer
         ' Every write in this call lands on one row: with RowCount 5, all cells go to row 4.

@@ -22,9 +22,9 @@ Partial Public Class WONJANG
         ' <= 22, both ends inclusive.
         ascw.DefaultView.RowFilter = "l고 >= " & CByte(19) & " AND l고 <= " & CByte(22) '입고처,품목,사이즈
         ' When no row passes the filter, the method exits before any connection is opened, after
-        ' aser(False) and the arrow cursor are applied.
+        ' F작업중설정(False) and the arrow cursor are applied.
         If ascw.DefaultView.Count = 0 Then '품목없는경우
-            aser(False) : Cursor = Cursors.Arrow
+            F작업중설정(False) : Cursor = Cursors.Arrow
             Exit Sub
         End If
 
@@ -148,7 +148,7 @@ Partial Public Class WONJANG
                     Loop : reader.Close()
                     Catch ex
                         If reader IsNot Nothing Then reader.Close()
-                        asde.Close() : aser(False) : Cursor = Cursors.Arrow
+                        asde.Close() : F작업중설정(False) : Cursor = Cursors.Arrow
                         MsgBox(ex.Message) : Return
                     End Try
 
@@ -160,8 +160,8 @@ Partial Public Class WONJANG
                         found1 = True
                     End If : If found2 And found1 Then Exit For
                 Next
-                ' asdj and asdk, passed to asfe here, are formatted into the record built next.
-                asfe(ascf, arvo, arvx, arvz, ECod, arwe, arwg, arwh, arwk, asdn, asdj, asdk, True)
+                ' asdj and asdk, passed to F원가마진계산 here, are formatted into the record built next.
+                F원가마진계산(ascf, arvo, arvx, arvz, ECod, arwe, arwg, arwh, arwk, asdn, asdj, asdk, True)
 
                 ' The fields are split back by index. Field 0 is a space-joined sort prefix.
                 ' Fields 1 to 3 are the name, color and code. Field 5 is SiCust, 6 is pc運, 7 is
@@ -171,7 +171,7 @@ Partial Public Class WONJANG
             End If : row = Nothing
         Next
         asde.Close()
-        If arr2.Count = 0 Then aser(False) : Cursor = Cursors.Arrow : Exit Sub
+        If arr2.Count = 0 Then F작업중설정(False) : Cursor = Cursors.Arrow : Exit Sub
         ' Records are sorted as whole strings, so the leading sort prefix decides the row order
         ' and brings the same group together.
         arr2.Sort()

@@ -43,10 +43,10 @@ Partial Public Class WONJANG
             arl1 = New ArrayList
             ' Keeps only checked rows whose SO_KIND lies between the 서고 and 지외 kinds, inclusive.
             ascw.DefaultView.RowFilter = "CHK='1' AND  SO_KIND>=" & config.xKIND.서고 & " AND SO_KIND<=" & config.xKIND.지외
-            ' With no matching rows, aser(False) is called and the method exits before touching
+            ' With no matching rows, F작업중설정(False) is called and the method exits before touching
             ' the grid.
             If ascw.DefaultView.Count = 0 Then
-                aser(False)
+                F작업중설정(False)
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
@@ -127,7 +127,7 @@ Partial Public Class WONJANG
                 dr = Nothing
             Next
             If arl1.Count = 0 Then
-                aser(False)
+                F작업중설정(False)
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If

@@ -73,10 +73,10 @@ Partial Public Class WONJANG
     ''' <summary>
     ''' Fills one print line for the row at asbz. It first searches earlier years for history text,
     ''' then sets amounts and remark text according to the kind code arvz, writes the year columns
-    ''' at grid row xROWC, and finally hands the row either to a history routine or to asfc. In
+    ''' at grid row xROWC, and finally hands the row either to a history routine or to F출력행채우기. In
     ''' merged mode it can move asbz forward over several rows.
     ''' </summary>
-    Private Sub aseu(ByVal oConn As OleDbConnection, ByVal xROWC As Integer) '원장입력
+    Private Sub F원장행채우기(ByVal oConn As OleDbConnection, ByVal xROWC As Integer) '원장입력
         Dim sCMD As OleDbCommand
         Dim nCnt As Integer
         Dim nSRSQ As Integer
@@ -191,8 +191,8 @@ Partial Public Class WONJANG
         End If
 
         ' asdj from this call is added to the three running totals for the row. The merge loop
-        ' below calls asfe again for each row it takes in.
-        asfe(ascf, arvo, arvx, arvz, arvw, arwe, arwg, arwh, arwk, asdn, asdj, asdk, False)
+        ' below calls F원가마진계산 again for each row it takes in.
+        F원가마진계산(ascf, arvo, arvx, arvz, arvw, arwe, arwg, arwh, arwk, asdn, asdj, asdk, False)
         asbt += asdj
         asbm += asdj
         asbf += asdj
@@ -258,11 +258,11 @@ Partial Public Class WONJANG
 
         asdv = util.StrIF(arvx > 0, util.drSTR(arvx, 7), "")
 
-        ' For kinds 5, 6 and 9 the quantity and arwg columns are zeroed before asfd.
+        ' For kinds 5, 6 and 9 the quantity and arwg columns are zeroed before F합계누적.
         If arvz = 5 Or arvz = 6 Or arvz = 9 Then
             asdg = 0
             asdi = 0
-            asfd()
+            F합계누적()
         ElseIf arvz = 7 Or arvz = 8 Or asay = -4 Then
 
             If arvz = 7 Or arvz = 8 Then
@@ -304,16 +304,16 @@ Partial Public Class WONJANG
                 asdz = ""
             End If
 
-            ' Every branch of this group zeroes the quantity and arwg columns and then calls asfd.
+            ' Every branch of this group zeroes the quantity and arwg columns and then calls F합계누적.
             asdg = 0
             asdi = 0
-            asfd()
+            F합계누적()
         Else
             If util.ASCAN(New Integer() {11, 12, 28, 31}, arvz) > -1 Then
                 asdz = "" & util.TRIM(CStr(arzc(asbz))) & ""
                 asdg = 0
                 asdi = 0
-                asfd()
+                F합계누적()
             ElseIf util.ASCAN(New Integer() {29}, arvz) > -1 Then
                 asdg = 0
                 asdi = 0
@@ -324,7 +324,7 @@ Partial Public Class WONJANG
                 Else
                     asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(arwe)), 6, 16), "", "") & ""
                 End If
-                asfd()
+                F합계누적()
             ElseIf util.ASCAN(New Integer() {30}, arvz) > -1 Then
                 asdg = 0
                 asdi = 0
@@ -333,7 +333,7 @@ Partial Public Class WONJANG
                 Else
                     asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(arwg)), 6, 16), "", "") & ""
                 End If
-                asfd()
+                F합계누적()
             Else
                 If util.HSCAN(ascl.spFIELD, "REQQT2") > -1 Then
                     asdl = 7
@@ -406,28 +406,28 @@ Partial Public Class WONJANG
                         asds = asds + asac(asbz) * arwe
                         asdt = asdt + arzw(asbz) * arwe
 
-                        asfe(ascf, arvo, arvx, arvz, arvw, arwe, arwg, arwh, arwk, asdn, asdj, asdk, False)
+                        F원가마진계산(ascf, arvo, arvx, arvz, arvw, arwe, arwg, arwh, arwk, asdn, asdj, asdk, False)
                         nSumReqAmt = nSumReqAmt + asdj
                         If nCnt > 1 Then
                             asbt = asbt + asdj
                             asbm = asbm + asdj
                             asbf = asbf + asdj
                         End If
-                        asfd()
+                        F합계누적()
                         ' When the next row is past the end or any key differs, asbz goes back to
                         ' the last row merged and that row is reloaded, so asbz is left on the
                         ' last row that was consumed.
                         asbz = asbz + 1
                         If asbz > arwu.Count - 1 Then
                             asbz = iCtl
-                            asfk(asbz)
+                            F현재행읽기(asbz)
                             Exit Do
                         End If
-                        asfk(asbz)
+                        F현재행읽기(asbz)
                         If arvo <> asbu Or nArvz0 <> arvz Or _
                             nArvx0 <> arvx Or nArwa0 <> arwa Or nArwb0 <> arwb Then
                             asbz = iCtl
-                            asfk(asbz)
+                            F현재행읽기(asbz)
                             Exit Do
                         End If
                     Loop
@@ -464,7 +464,7 @@ Partial Public Class WONJANG
                     ElseIf arvz = 20 Or arvz = 22 Or arvz = 23 Or arvz = 26 Then
                         asdu = "" & util.TRIM(CStr(arzc(asbz))) & "" & arvt
                     End If
-                    asfd()
+                    F합계누적()
                 End If
             End If
         End If
@@ -477,12 +477,12 @@ Partial Public Class WONJANG
         ascl.fpS.Cells(xROWC, ascl.pos("", True)).Text = util.drLEFT(util.YEAR4(arvo), 7)
 
         iWhere = xROWC
-        ' In merged mode asfc gets the row position asbz instead of the grid row.
+        ' In merged mode F출력행채우기 gets the row position asbz instead of the grid row.
         If rd건별처리.Checked Then '건별처리의 경우
             iWhere = asbz
         End If
 
-        ' Each history choice returns before asfc. asfc runs only when the check box is off or the
+        ' Each history choice returns before F출력행채우기. F출력행채우기 runs only when the check box is off or the
         ' index is 0 or above 7.
         If ck이력제.Checked AndAlso (cb이력제.SelectedIndex = 1 Or cb이력제.SelectedIndex = 6) Then
             asfb()
@@ -500,7 +500,7 @@ Partial Public Class WONJANG
             asez()
             Return
         End If
-        asfc(iWhere)
+        F출력행채우기(iWhere)
         Return
 
     End Sub
