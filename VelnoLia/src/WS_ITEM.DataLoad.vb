@@ -213,7 +213,7 @@ Partial Public Class WS_ITEM
             aspj.F본사현재고산출(cn)
         End If
 
-        aspr(is다시읽기)
+        품목그리드표시(is다시읽기)
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -220,8 +220,8 @@ Partial Public Class WS_ITEM
 
         Dim rowSel As Integer
 
-        ' asrz is called first, the same call made when the item grid loses a cell or focus.
-        Call asrz()
+        ' 선택품목동기화 is called first, the same call made when the item grid loses a cell or focus.
+        Call 선택품목동기화()
 
 
         Dim j As Integer = 0
@@ -478,11 +478,11 @@ Partial Public Class WS_ITEM
     End Sub
 
     Private Sub FpItem_LeaveCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.LeaveCellEventArgs) Handles FpItem.LeaveCell
-        Call asrz()
+        Call 선택품목동기화()
     End Sub
 
     Private Sub FpItem_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles FpItem.Leave
-        Call asrz()
+        Call 선택품목동기화()
     End Sub
 
 

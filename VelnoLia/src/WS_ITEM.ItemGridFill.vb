@@ -9,7 +9,7 @@ Partial Public Class WS_ITEM
     ''' branch headers, calls 선택항목_다시읽기, sorts if configured, sets the window title and places the
     ''' first selection.
     ''' </summary>
-    Private Sub aspr(Optional ByVal a As Boolean = False)
+    Private Sub 품목그리드표시(Optional ByVal a As Boolean = False)
         ' All work, including the cursor change, happens only when this gate returns True;
         ' otherwise the grid, fields and title are left exactly as they were.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(19756) Then

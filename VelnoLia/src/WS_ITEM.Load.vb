@@ -12,7 +12,7 @@ Partial Public Class WS_ITEM
    Dim asoe As String
    ''' <summary>
    ''' Tail of the window settings string from position 19, holding the panel width and the column
-   ''' widths read by aspp.
+   ''' widths read by F컬럼폭복원.
    ''' </summary>
    Dim asof As String
    ''' <summary>
@@ -58,7 +58,7 @@ Partial Public Class WS_ITEM
       t += drSTR(Left, 5)
       t += drSTR(pn대분류.Width, 3)
 
-      ' Columns from index 3 on are saved at 3 chars each; aspp reads them back in the same order,
+      ' Columns from index 3 on are saved at 3 chars each; F컬럼폭복원 reads them back in the same order,
       ' so the two loops must cover the same columns.
       For hH = 3 To lstItem.Columns.Count - 1
          t += drSTR(lstItem.Columns(hH).Width, 3)
@@ -221,12 +221,12 @@ Partial Public Class WS_ITEM
          ctm다중선택모드.Enabled = False
       End If
 
-      ' Search options must be restored before F초기설정 runs. aspp needs asof, so asof is set just
+      ' Search options must be restored before F초기설정 runs. F컬럼폭복원 needs asof, so asof is set just
       ' before it.
       F조회환경()
       F초기설정()
 
-      asof = SUBS(asoe, 19, 10000000) : aspp()
+      asof = SUBS(asoe, 19, 10000000) : F컬럼폭복원()
 
       bt반복.Enabled = False
 
@@ -249,7 +249,7 @@ Partial Public Class WS_ITEM
 
    End Sub
 
-   Private Sub aspp()
+   Private Sub F컬럼폭복원()
 
       Dim hH폰트 As String
       Dim hH, p, x1, x2 As Integer

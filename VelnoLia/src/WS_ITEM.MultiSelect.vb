@@ -4,7 +4,7 @@ Partial Public Class WS_ITEM
     ''' Keeps asov/asow (codes and quantities of the ticked item rows) in step with the grid: a ticked
     ''' row's quantity is updated or added, an unticked row is dropped. Rows not on screen keep their entries.
     ''' </summary>
-    Private Sub asrz()
+    Private Sub 선택품목동기화()
         If asov Is Nothing Then asov = New ArrayList : asow = New ArrayList
         Dim i1, i2 As Integer, I품목코드 As Integer
         For i1 = 0 To lstItem.RowCount - 1
