@@ -27,7 +27,7 @@ Partial Public Class WS_TioSeek
     ''' up in the two-year table dt, decodes its BIGO text into flags and order status, and finally
     ''' publishes the grid's table through gd.
     ''' </summary>
-    Private Function ataa(Optional ByVal 거래처코드 As String = "") As String
+    Private Function F전표집계(Optional ByVal 거래처코드 As String = "") As String
         '전표입력 auto
         '--------------------------------------------------------------------------------------
         Dim bb As Integer
@@ -360,11 +360,11 @@ bypass3:
         If Grid.RowCount = 0 Then
 
             z = -1
-            ataa = "미해당"
+            F전표집계 = "미해당"
             Exit Function
         End If
         gd = Grid.Table
-        ataa = "OK"
+        F전표집계 = "OK"
 
     End Function
 
