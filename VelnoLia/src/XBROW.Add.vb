@@ -31,7 +31,7 @@ Partial Public Class XBROW   ' Form
         If lstitem.RowCount > 0 Then
             Now항목코드 = CInt(lstitem.Cells(i, posCODE).Value)
             Now항목명 = CStr(lstitem.Cells(i, posNAME).Value)
-            atfl = athl(lstitem.Cells(i, f.pos(en4대문자_지점.a지점, True, True)).Text)
+            atfl = F두자리숫자(lstitem.Cells(i, f.pos(en4대문자_지점.a지점, True, True)).Text)
 
         Else
             ' With an empty grid there is no source row, so no copy is attempted and a plain new
@@ -140,14 +140,14 @@ Partial Public Class XBROW   ' Form
             dao.DataLoadtf = False
             dao.DataLoad()
 
-            ' On OK the list is rebuilt, reloaded and redrawn, then athn is called with the new
+            ' On OK the list is rebuilt, reloaded and redrawn, then F항목행선택 is called with the new
             ' code; any other result deletes the record.
             If dao.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Call ItemForm()
                 Call DataLoad(False)
                 Call Display()
 
-                Call athn(Now항목코드)
+                Call F항목행선택(Now항목코드)
             Else
                 p추가취소 = True
                 F거래처삭제(Now항목코드)
@@ -177,7 +177,7 @@ Partial Public Class XBROW   ' Form
                 Call ItemForm()
                 Call DataLoad(False)
                 Call Display()
-                Call athn(Now항목코드)
+                Call F항목행선택(Now항목코드)
 
                 ' Records the time of the latest successful employee add.
                 s최근사원수정시각 = Now.ToLongTimeString
@@ -209,7 +209,7 @@ Partial Public Class XBROW   ' Form
                 Call ItemForm()
                 Call DataLoad(False)
                 Call Display()
-                Call athn(Now항목코드)
+                Call F항목행선택(Now항목코드)
                 ' Records the time of the latest successful contact add.
                 s최근명함수정시각 = Now.ToLongTimeString
             Else

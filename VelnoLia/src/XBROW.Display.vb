@@ -103,8 +103,8 @@ Partial Public Class XBROW
                     Next
                 Case "반품여부"
                     For r = 0 To lstitem.RowCount - 1
-                        gu2 = athl(lstitem.Cells(r, f.pos("반품여부", True, True)).Text)
-                        ' Rows whose 반품여부 text converts through athl to 1 or more are drawn white
+                        gu2 = F두자리숫자(lstitem.Cells(r, f.pos("반품여부", True, True)).Text)
+                        ' Rows whose 반품여부 text converts through F두자리숫자 to 1 or more are drawn white
                         ' on green.
                         If gu2 >= 1 Then
                             lstitem.Cells(r, f.pos("빨강_ForeColor", True, True)).ForeColor = Color.White
@@ -190,7 +190,7 @@ Partial Public Class XBROW
         ' 입고지역 converts to 1 or more.
         If config.al멀티커넥션.Count > 1 AndAlso f.pos("입고지역", False, True) > -1 Then '입고지역코드
             For r = 0 To lstitem.RowCount - 1
-                c = athl(lstitem.Cells(r, f.pos("입고지역", True, True)).Text)
+                c = F두자리숫자(lstitem.Cells(r, f.pos("입고지역", True, True)).Text)
                 If c >= 1 Then
                     lstitem.Cells(r, 0).ForeColor = Color.Green
                 End If

@@ -7,7 +7,7 @@ Partial Public Class XBROW
 
 
     ''' <summary>
-    ''' Holds athl's result for the selected row's "통장건수" cell. A value above zero blocks edit
+    ''' Holds F두자리숫자's result for the selected row's "통장건수" cell. A value above zero blocks edit
     ''' and delete, and the value is passed on to the bank, card and accounting dialogs.
     ''' </summary>
     Private atfl As Integer
@@ -238,9 +238,9 @@ Partial Public Class XBROW
         i = lstitem.ActiveRowIndex
         Now항목코드 = lstitem.Cells(i, posCODE).Value
 
-        ' f.pos finds the "통장건수" column by its label, and athl converts that cell's text. A
+        ' f.pos finds the "통장건수" column by its label, and F두자리숫자 converts that cell's text. A
         ' positive result means linked transactions exist, so the edit is refused.
-        atfl = athl(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
+        atfl = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
 
 
 
@@ -250,8 +250,8 @@ Partial Public Class XBROW
         End If
 
 
-        ' atjq receives the row's code and name before the dialog opens.
-        atjq(CInt(lstitem.Cells(i, posCODE).Value), CStr(lstitem.Cells(i, posNAME).Value))
+        ' 최근검색추가 receives the row's code and name before the dialog opens.
+        최근검색추가(CInt(lstitem.Cells(i, posCODE).Value), CStr(lstitem.Cells(i, posNAME).Value))
 
         Cursor = Cursors.WaitCursor
 
@@ -290,7 +290,7 @@ Partial Public Class XBROW
 
 
         ' After OK, the dialog is disposed and the entity's edit time is stamped. The grid is
-        ' then rebuilt in order (layout, data, display), and athn reselects the edited entry
+        ' then rebuilt in order (layout, data, display), and F항목행선택 reselects the edited entry
         ' by code because its row may have moved.
         If Dialog.DialogResult() = DialogResult.OK Then    '왜냐 하면, 중지후 다시 시작할 수 있기때문
             Dialog.Dispose()
@@ -303,7 +303,7 @@ Partial Public Class XBROW
             ItemForm()
             DataLoad(False)
             Display()
-            athn(Now항목코드)
+            F항목행선택(Now항목코드)
         End If
         FpItem.Focus() '-----왼쪽 항목선택하게 해줘야 그다음 명함 수정이 가능함.
 
@@ -314,11 +314,11 @@ Partial Public Class XBROW
 
     ''' <summary>
     ''' Scans the refilled rows for the one whose posCODE cell equals Now항목코드. It selects that
-    ''' row, scrolls it to the middle of the view and passes it to atjq. If no row matches, the
+    ''' row, scrolls it to the middle of the view and passes it to 최근검색추가. If no row matches, the
     ''' selection stays as it was; the loop bound comes from dt_pub, so the grid must hold at
     ''' least that many rows.
     ''' </summary>
-    Private Sub athn(ByVal 항목코드 As Integer)
+    Private Sub F항목행선택(ByVal 항목코드 As Integer)
         For i As Integer = 0 To dt_pub.Rows.Count - 1
             If lstitem.Cells(i, posCODE).Value = Now항목코드 Then
                 lstitem.SetActiveCell(i, 0)
@@ -326,7 +326,7 @@ Partial Public Class XBROW
                 FpItem.ShowRow(0, i, VerticalPosition.Center)
                 Dim j As Integer = i
 
-                atjq(CInt(lstitem.Cells(j, posCODE).Value), CStr(lstitem.Cells(j, posNAME).Value))
+                최근검색추가(CInt(lstitem.Cells(j, posCODE).Value), CStr(lstitem.Cells(j, posNAME).Value))
 
                 Exit For
             End If
@@ -351,13 +351,13 @@ Partial Public Class XBROW
 
         Now항목코드 = lstitem.Cells(i, posCODE).Value
 
-        atfl = athl(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
+        atfl = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
 
 
         ' A code of 0 means no real entry is selected, so nothing opens.
         If Now항목코드 = 0 Then MsgBox("항목이 없습니다") : Exit Sub
 
-        atjq(CInt(lstitem.Cells(i, posCODE).Value), CStr(lstitem.Cells(i, posNAME).Value))
+        최근검색추가(CInt(lstitem.Cells(i, posCODE).Value), CStr(lstitem.Cells(i, posNAME).Value))
 
 
         Cursor = Cursors.WaitCursor
@@ -419,7 +419,7 @@ Partial Public Class XBROW
         Now항목명 = lstitem.Cells(i, posNAME).Value
 
 
-        atfl = athl(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
+        atfl = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
 
 
         If Now항목코드 = 0 Then MsgBox("항목이 없습니다") : Exit Sub

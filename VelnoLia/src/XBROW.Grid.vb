@@ -23,7 +23,7 @@ Partial Public Class XBROW
 
         ' Only non-empty search text is recorded, with code 0 because no item is chosen yet.
         If tb검색.Text.Trim.Length > 0 Then
-            atjq(0, tb검색.Text.Trim)
+            최근검색추가(0, tb검색.Text.Trim)
         End If
 
         ' Paging restarts at the first page so the new result set is not opened at a stale page.
@@ -235,7 +235,7 @@ Partial Public Class XBROW
             ' The returned row is built from the code, name and second code columns of the active
             ' row, then stored as a recent search.
             arrObjADD(retArr, {lstitem.Cells(i, posCODE).Value, lstitem.Cells(i, posNAME).Value, lstitem.Cells(i, posCODE2).Value})
-            atjq(lstitem.Cells(i, posCODE).Value, lstitem.Cells(i, posNAME).Value)
+            최근검색추가(lstitem.Cells(i, posCODE).Value, lstitem.Cells(i, posNAME).Value)
             DialogResult = Windows.Forms.DialogResult.OK
         End If
         Me.Close()

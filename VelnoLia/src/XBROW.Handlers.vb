@@ -175,7 +175,7 @@ Partial Public Class XBROW
         Dim frm As GuraeGet3
         Dim 행 As Integer = lstitem.ActiveRowIndex
         Now항목코드 = CInt(lstitem.Cells(행, posCODE).Value)
-        atfl = athl(lstitem.Cells(행, f.pos("", True, True)).Text)
+        atfl = F두자리숫자(lstitem.Cells(행, f.pos("", True, True)).Text)
         ' The yearly view needs a nonzero code and an atfl value that is not positive; otherwise
         ' it warns and opens nothing.
         If Now항목코드 = 0 Then
@@ -219,7 +219,7 @@ Partial Public Class XBROW
         End If
         Now항목코드 = CInt(lstitem.Cells(행, posCODE).Value)
         Now항목명 = CStr(lstitem.Cells(행, posNAME).Value)
-        atfl = athl(lstitem.Cells(행, f.pos("", True, True)).Text)
+        atfl = F두자리숫자(lstitem.Cells(행, f.pos("", True, True)).Text)
         If Now항목코드 = 0 Then
             MsgBox("", MsgBoxStyle.OkOnly)
             Exit Sub
@@ -388,12 +388,12 @@ Partial Public Class XBROW
             CallByName(frm, "", CallType.Let, False)
             CallByName(frm, "", CallType.Method)
             If CallByName(frm, "", CallType.Get) = DialogResult.OK Then
-                ' On OK the list is reloaded and athn is given the new code.
+                ' On OK the list is reloaded and F항목행선택 is given the new code.
                 CallByName(frm, "", CallType.Method)
                 ItemForm()
                 DataLoad(False)
                 Display()
-                athn(Now항목코드)
+                F항목행선택(Now항목코드)
             Else
                 ' On any other result the new record is deleted with the routine that matches
                 ' WORK.

@@ -512,7 +512,7 @@ Partial Public Class XBROW
     ''' <summary>
     ''' Returns the value util.drVAL gives for the first two characters of the text, as an integer.
     ''' </summary>
-    Private Function athl(ByVal arg입력값 As String) As Int32   '폰트영역읽기
+    Private Function F두자리숫자(ByVal arg입력값 As String) As Int32   '폰트영역읽기
         Return CInt(util.drVAL(util.drLEFT(arg입력값, 2), True))
     End Function
 

@@ -181,7 +181,7 @@ Partial Public Class XBROW
     ctm최근검색6.Click, ctm최근검색7.Click, ctm최근검색8.Click, ctm최근검색9.Click, _
     ctm최근검색10.Click
         ' Menu text starting with a positive number reruns that saved search. Otherwise, SUBS from
-        ' position 8 skips the number-and-parenthesis prefix that atjq writes, and the rest is
+        ' position 8 skips the number-and-parenthesis prefix that 최근검색추가 writes, and the rest is
         ' searched as text.
         Dim 번호 As Integer = drVAL(por.Text, True)
         If 번호 > 0 Then
@@ -218,7 +218,7 @@ Partial Public Class XBROW
         Next
     End Sub
 
-    Private Sub atjq(ByVal 검색번호 As Integer, ByVal 검색명 As String)
+    Private Sub 최근검색추가(ByVal 검색번호 As Integer, ByVal 검색명 As String)
         Dim t검색명 As String = STRZERO(검색번호, 6) & "(" & 검색명
         최근검색목록읽기()
         ' Only the top entry is checked, so running an older search again adds a second copy of it

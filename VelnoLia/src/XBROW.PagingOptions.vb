@@ -5,7 +5,7 @@ Imports FarPoint.Win.Spread
 Partial Public Class XBROW
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Result of athl on the row's 서명 column text. Any value above zero blocks the signature
+    ''' Result of F두자리숫자 on the row's 서명 column text. Any value above zero blocks the signature
     ''' image.
     ''' </summary>
     Dim m_signState As Integer
@@ -243,7 +243,7 @@ Partial Public Class XBROW
         row = lstitem.ActiveRowIndex
         Now항목코드 = CInt(lstitem.Cells(row, posCODE).Value)
         ' The 서명 column index is looked up through f.pos on each click.
-        m_signState = athl(lstitem.Cells(row, f.pos(Str_서명, True, True)).Text)
+        m_signState = F두자리숫자(lstitem.Cells(row, f.pos(Str_서명, True, True)).Text)
 
         If Now항목코드 = 0 Then
             util.SIGN(Str_약조회한_항목이_없습니다, 2, Str_경고창, True, False, True)
