@@ -91,7 +91,7 @@ Partial Public Class XCARD
             ' gone through and is not rolled back.
             Try : cmd.ExecuteNonQuery()
             Catch ex As Exception : MsgBox(ex.Message) : End Try
-            atpm(conn, "")
+            F카드목록읽기(conn, "")
             conn.Close()
 
         Else
@@ -273,7 +273,7 @@ Partial Public Class XCARD
                 End If
                 fpS.Columns(i).Width = IIf(width = 0, 50, width)
             Next
-            conn = New OleDbConnection(ConnStr) : conn.Open() : atpm(conn, "") : conn.Close()
+            conn = New OleDbConnection(ConnStr) : conn.Open() : F카드목록읽기(conn, "") : conn.Close()
         End If
         form.Dispose()
     End Sub

@@ -92,7 +92,7 @@ Partial Public Class XCARD
                 End If
 
                 ' lastRNum ends up as the approval number of the last processed row. It decides
-                ' whether the identity lookup runs and is passed to atpm after the loop.
+                ' whether the identity lookup runs and is passed to F카드목록읽기 after the loop.
                 lastRNum = fpS.Cells(rNum, atph.pos("승인번호", True, True)).Text
                 p승인번호 = fpS.Cells(rNum, atph.pos("승인번호", True, True)).Text
 
@@ -184,9 +184,9 @@ Partial Public Class XCARD
 
         Next
 
-        ' atpm runs while the connection is still open. Then cb정렬_SelectedIndexChanged is called directly with
+        ' F카드목록읽기 runs while the connection is still open. Then cb정렬_SelectedIndexChanged is called directly with
         ' placeholder sender and event arguments, as if it were an event handler.
-        atpm(Conn, lastRNum)
+        F카드목록읽기(Conn, lastRNum)
 
         cb정렬_SelectedIndexChanged(New Object, New System.EventArgs)
 
@@ -242,12 +242,12 @@ Partial Public Class XCARD
 
     '조회하고 쓰자
     Private Sub bt승인일이후읽기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt승인일이후읽기.Click
-        ' Opens its own connection just for the atpm call with an empty approval number and closes
+        ' Opens its own connection just for the F카드목록읽기 call with an empty approval number and closes
         ' it afterwards.
         Dim Conn As OleDb.OleDbConnection
         Conn = New OleDb.OleDbConnection(ConnStr)
         Conn.Open()
-        atpm(Conn, "")
+        F카드목록읽기(Conn, "")
         Conn.Close()
     End Sub
 
@@ -276,7 +276,7 @@ Partial Public Class XCARD
     ''' remainder, so the two always add back to the net. Example: 10000 net gives 9090.9, rounded
     ''' to 9091, leaving 909 VAT. It also resets UpDown부가세 to 0.
     ''' </summary>
-    Private Sub atqh()
+    Private Sub F과세부가세분리()
 
         Dim R과세금액 As Decimal
         R과세금액 = util.drVAL(Me.tb승인금액.Text, True) - util.drVAL(Me.tb면세금액.Text, True) - util.drVAL(Me.tb봉사료.Text, True)
@@ -294,7 +294,7 @@ Partial Public Class XCARD
     ''' </summary>
     Private Sub tb승인금액_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb승인금액.KeyUp
 
-        atqh()
+        F과세부가세분리()
 
     End Sub
 
@@ -303,7 +303,7 @@ Partial Public Class XCARD
     ''' </summary>
     Private Sub tb봉사료_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb봉사료.KeyUp
 
-        atqh()
+        F과세부가세분리()
 
     End Sub
 
@@ -312,7 +312,7 @@ Partial Public Class XCARD
     ''' </summary>
     Private Sub tb면세금액_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb면세금액.KeyUp
 
-        atqh()
+        F과세부가세분리()
 
     End Sub
 
@@ -341,7 +341,7 @@ Partial Public Class XCARD
     End Sub
 
     ''' <summary>
-    ''' Any change of the all, sales-only or purchases-only filter reloads the list through atpm on
+    ''' Any change of the all, sales-only or purchases-only filter reloads the list through F카드목록읽기 on
     ''' a fresh connection, unless atpc is False.
     ''' </summary>
     Private Sub rd전체보기_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd전체보기.CheckedChanged, rd매출만.CheckedChanged, rd매입만.CheckedChanged
@@ -352,7 +352,7 @@ Partial Public Class XCARD
         Conn = New OleDb.OleDbConnection(ConnStr)
         Conn.Open()
 
-        atpm(Conn, "")
+        F카드목록읽기(Conn, "")
         Conn.Close()
 
     End Sub

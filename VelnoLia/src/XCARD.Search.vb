@@ -39,7 +39,7 @@ Partial Public Class XCARD
     ''' row. If s검색 is given, the start is the first row whose diXCODE matches it. Otherwise the
     ''' start is the row found by the virtual-clock date scan.
     ''' </summary>
-    Private Sub atpm(ByVal DB As OleDb.OleDbConnection, Optional ByVal s검색 As String = "")
+    Private Sub F카드목록읽기(ByVal DB As OleDb.OleDbConnection, Optional ByVal s검색 As String = "")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Dim SqlStr As String
         Dim rn As Integer

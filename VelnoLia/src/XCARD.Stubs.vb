@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Class XCARD
 
     ''' <summary>
-    ''' Grid columns and reading are the layout and G_CARD steps of the other pieces (fp초기화, atpm);
+    ''' Grid columns and reading are the layout and G_CARD steps of the other pieces (fp초기화, F카드목록읽기);
     ''' the other steps' bodies are not in the sources: the info line, the auxiliary grid click, the
     ''' totals, the VAT split, the logo, the terminal settings file, the post-approval step and the
     ''' work log. They keep the callers' contracts and do nothing else.
@@ -12,7 +12,7 @@ Partial Class XCARD
         fp초기화() : fp설정 = atph
     End Sub
     Private Sub fp자료읽기(ByVal cn As OleDbConnection, ByVal s조건 As String)
-        atpm(cn, s조건)
+        F카드목록읽기(cn, s조건)
     End Sub
     Private Sub atpw()
     End Sub
