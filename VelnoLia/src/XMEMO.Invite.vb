@@ -111,7 +111,7 @@ Partial Public Class XMEMO
     End Function
 
     ''' <summary>
-    ''' Collects the checked rows (column 0) and their upper-cased IDs (column 1). It then asks atxu
+    ''' Collects the checked rows (column 0) and their upper-cased IDs (column 1). It then asks F대화키찾기
     ''' for a conversation matching those IDs plus the current user's token. A match reopens it
     ''' through XMEMO등록 with "__". With no match, the user confirms and XMEMO_editNew opens as an
     ''' immediate conversation request.
@@ -142,7 +142,7 @@ Partial Public Class XMEMO
         End If
 
         '기존대화방이 존재하는지 확인
-        i = atxu(p선택된사용자 & ":" & xID & ";")
+        i = F대화키찾기(p선택된사용자 & ":" & xID & ";")
         If i > 0 Then
             '기존대화가 존재하는경우
             XMEMO등록(i, "__")
@@ -172,7 +172,7 @@ Partial Public Class XMEMO
 
     End Sub
     ''' <summary>
-    ''' An empty list makes atxu search for an existing all-user conversation. If one exists it is
+    ''' An empty list makes F대화키찾기 search for an existing all-user conversation. If one exists it is
     ''' reopened; otherwise, after confirmation, XMEMO_editNew gets an empty p선택된사용자.
     ''' </summary>
     Private Sub bt전체초대_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전체초대.Click
@@ -182,7 +182,7 @@ Partial Public Class XMEMO
         End If
 
         p선택된사용자 = ""
-        Dim i As Integer = atxu("")
+        Dim i As Integer = F대화키찾기("")
         If i > 0 Then
             '기존대화가 존재하는경우
             XMEMO등록(i, "__")
@@ -204,7 +204,7 @@ Partial Public Class XMEMO
     ''' when nothing matches. The callers treat any value above 0 as an existing conversation to
     ''' reopen.
     ''' </summary>
-    Private Function atxu(ByVal p명단 As String) As Integer
+    Private Function F대화키찾기(ByVal p명단 As String) As Integer
         Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(ConnStr)
         Dim i As Integer
         Dim str쿼리 As String
@@ -368,7 +368,7 @@ Partial Public Class XMEMO
         If xi.ShowDialog <> DialogResult.OK Then Exit Sub
         p선택된사용자 = xi.p선택된사용자
 
-        Dim i As Integer = atxu(p선택된사용자)
+        Dim i As Integer = F대화키찾기(p선택된사용자)
         If i > 0 Then
             '기존대화가 존재하는경우
             XMEMO등록(i, "__")
@@ -401,31 +401,31 @@ Partial Public Class XMEMO
 
     End Sub
     ''' <summary>
-    ''' Each of the four menu handlers flips its own item's check before calling atyf, so atyf
+    ''' Each of the four menu handlers flips its own item's check before calling F제목옵션저장, so F제목옵션저장
     ''' always sees the new state.
     ''' </summary>
     Private Sub 공개ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 공개ToolStripMenuItem.Click
         공개ToolStripMenuItem.Checked = Not (공개ToolStripMenuItem.Checked)
-        atyf()
+        F제목옵션저장()
 
     End Sub
     Private Sub 팝업ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 팝업ToolStripMenuItem.Click
 
         팝업ToolStripMenuItem.Checked = Not (팝업ToolStripMenuItem.Checked)
-        atyf()
+        F제목옵션저장()
 
     End Sub
 
     Private Sub 화면고정ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 화면고정ToolStripMenuItem.Click
 
         화면고정ToolStripMenuItem.Checked = Not (화면고정ToolStripMenuItem.Checked)
-        atyf()
+        F제목옵션저장()
 
     End Sub
 
     Private Sub 간단한화면ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 간단한화면ToolStripMenuItem.Click
         간단한화면ToolStripMenuItem.Checked = Not (간단한화면ToolStripMenuItem.Checked)
-        atyf()
+        F제목옵션저장()
 
     End Sub
 

@@ -27,12 +27,12 @@ Partial Public Class XMEMO
     End Sub
 
     ''' <summary>
-    ''' Order matters here: atyi runs first, the spread columns are defined before the saved layout
+    ''' Order matters here: F기본화면설정 runs first, the spread columns are defined before the saved layout
     ''' is applied, since column widths are set on the defined columns, and the timer starts only
     ''' after the grids are filled.
     ''' </summary>
     Private Sub XMEMO_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        atyi()
+        F기본화면설정()
         Me.KeyPreview = True        ''엔터키 다음칸 가능
         XNotifyIcon.Add(NotifyIcon1)
 
@@ -67,7 +67,7 @@ Partial Public Class XMEMO
     ''' Sets the config key (atwm) and the default layout (atwl) that XMEMO_폼조정_일반 reads: the
     ''' designed top, left (4 characters each), width and height (5 each), with no column widths.
     ''' </summary>
-    Private Sub atyi()
+    Private Sub F기본화면설정()
         Me.atwm = "XMEMO_폼조정"
         Me.atwl = Format(Me.Top, "0000") & Format(Me.Left, "0000") & Format(Me.Width, "00000") & Format(Me.Height, "00000")
     End Sub

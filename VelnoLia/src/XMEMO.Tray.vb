@@ -4,7 +4,7 @@ Partial Public Class XMEMO
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Chooses the sheet that atyf reads the selected memo from: Fps개인메모 when True, fps대화
+    ''' Chooses the sheet that F제목옵션저장 reads the selected memo from: Fps개인메모 when True, fps대화
     ''' otherwise.
     ''' </summary>
     Private 개인메모 As Boolean
@@ -19,7 +19,7 @@ Partial Public Class XMEMO
     ''' 85 from 화면고정 and 86 from 간단한화면. The other segments (2–31, 32–46, 47–50, 51–54, 55–59, 60–64,
     ''' 66–68, 69–83 and 84) are copied from the old 제목 at their start and width.
     ''' </summary>
-    Private Sub atyf()
+    Private Sub F제목옵션저장()
         Dim ado As System.Data.OleDb.OleDbDataAdapter
         Dim 번호 As Integer
         Dim 제목 As String
