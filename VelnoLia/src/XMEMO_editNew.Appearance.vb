@@ -11,11 +11,11 @@ Partial Public Class XMEMO_editNew
     Dim aucy As Boolean
 
     ''' <summary>
-    ''' Becomes True only after aufr commits a save.
+    ''' Becomes True only after F덧글저장 commits a save.
     ''' </summary>
     Dim audf As Boolean
     ''' <summary>
-    ''' Raw photo bytes. aufr saves them as-is and also makes the thumbnail from them, and Nothing
+    ''' Raw photo bytes. F덧글저장 saves them as-is and also makes the thumbnail from them, and Nothing
     ''' here leaves the thumbnail Nothing.
     ''' </summary>
     Dim audn() As Byte
@@ -25,18 +25,18 @@ Partial Public Class XMEMO_editNew
     ''' </summary>
     Dim audo As String
     ''' <summary>
-    ''' Compared with the text passed to aufr, and equal text skips the save entirely.
+    ''' Compared with the text passed to F덧글저장, and equal text skips the save entirely.
     ''' </summary>
     Dim audt As String
 
     ''' <summary>
-    ''' Filled by augg as parallel arrays: each row's value goes into aueg, and the colour at the
+    ''' Filled by F덧글색상읽기 as parallel arrays: each row's value goes into aueg, and the colour at the
     ''' same index goes into aueh.
     ''' </summary>
     Dim aueg() As String
     Dim aueh() As Color
     ''' <summary>
-    ''' Set by aufy when isMainChange is True and cleared with auek when the state is reset. Every
+    ''' Set by F변경상태설정 when isMainChange is True and cleared with auek when the state is reset. Every
     ''' handler here passes False, so they set auek instead.
     ''' </summary>
     Dim auej As Boolean
@@ -48,7 +48,7 @@ Partial Public Class XMEMO_editNew
     ''' Returns True only when the insert commits. Unchanged text returns False without any database
     ''' work, and a failed clock sync returns False when showMessage is True.
     ''' </summary>
-    Private Function aufr(ByVal memoText As String, Optional ByVal showMessage As Boolean = True) As Boolean
+    Private Function F덧글저장(ByVal memoText As String, Optional ByVal showMessage As Boolean = True) As Boolean
         If memoText = audt Then Return False
         If Not util.F시계동기화(False, False) Then
             If showMessage = True Then
@@ -130,7 +130,7 @@ Partial Public Class XMEMO_editNew
             ' the error only when showMessage is True.
             cmd.ExecuteNonQuery() 'select문 이 아니면 사용.
             trans1.Commit() '커밋  
-            aufn(False)
+            F덧글갱신(False)
             audf = True
             Return True
         Catch e As Exception
@@ -221,7 +221,7 @@ Partial Public Class XMEMO_editNew
         If auei = False Then Return
         ' The track bar value is a percentage, so 80 gives an opacity of 0.8.
         Me.Opacity = TrackBar1.Value / 100
-        aufy(True, False)
+        F변경상태설정(True, False)
     End Sub
 
     ''' <summary>
@@ -248,7 +248,7 @@ Partial Public Class XMEMO_editNew
     ''' Passing False resets both change flags and greys out the save button, for example after a
     ''' successful save.
     ''' </summary>
-    Private Sub aufy(ByVal changed As Boolean, Optional ByVal isMainChange As Boolean = True)
+    Private Sub F변경상태설정(ByVal changed As Boolean, Optional ByVal isMainChange As Boolean = True)
         If changed = True Then '화면변화가 있을때
             If isMainChange Then auej = True Else auek = True
             bt본문저장.ForeColor = Color.Red : bt본문저장.Enabled = True
@@ -263,7 +263,7 @@ Partial Public Class XMEMO_editNew
     ''' </summary>
     Private Sub aufz(ByVal sender As Object, ByVal e As EventArgs)
         If auei = False Then Return
-        aufy(True, False)
+        F변경상태설정(True, False)
     End Sub
 
     Private Sub 창크기변경(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
@@ -308,7 +308,7 @@ Partial Public Class XMEMO_editNew
         Dim dd As New FontDialog
         If dd.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
             tb본문.Font = dd.Font
-            aufy(True, False)
+            F변경상태설정(True, False)
         End If
 
 
@@ -331,7 +331,7 @@ Partial Public Class XMEMO_editNew
         dd.AnyColor = True '사용자색깔사용가능
         If dd.ShowDialog = Windows.Forms.DialogResult.OK Then
             F바닥셋팅색변경(dd.Color)
-            aufy(True, False)
+            F변경상태설정(True, False)
         End If
     End Sub
 
@@ -344,7 +344,7 @@ Partial Public Class XMEMO_editNew
             ' colour, so only parts that read the stored setting can change.
             util.cfg(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812120), util.F컬러문자열생성(dd.Color))
             F바닥셋팅색변경(tb본문.BackColor)
-            aufy(True, False)
+            F변경상태설정(True, False)
         End If
     End Sub
 
@@ -355,7 +355,7 @@ Partial Public Class XMEMO_editNew
         dd.AnyColor = True '사용자색깔사용가능
         If dd.ShowDialog = Windows.Forms.DialogResult.OK Then
             F배경글씨색변경(dd.Color)
-            aufy(True, False)
+            F변경상태설정(True, False)
         End If
     End Sub
 
@@ -363,7 +363,7 @@ Partial Public Class XMEMO_editNew
     ''' DataAdapter.Fill opens and closes the connection itself. Zero rows turns both arrays into
     ''' empty arrays, because the upper bound is -1.
     ''' </summary>
-    Private Sub augg()
+    Private Sub F덧글색상읽기()
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(20572) Then Return
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
         Dim _sql As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812136)
@@ -391,10 +391,10 @@ Partial Public Class XMEMO_editNew
         dd.FullOpen = True '원색바탕전체사용
         dd.AnyColor = True '사용자색깔사용가능
         If dd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Saves the user's own comment colour for this memo, then augg reloads the colour
+            ' Saves the user's own comment colour for this memo, then F덧글색상읽기 reloads the colour
             ' table so the new colour is shown straight away.
             XMEMO.profile내덧글색상(autokey, dd.Color, Me.tb본문.ForeColor, True)
-            augg()
+            F덧글색상읽기()
             aucz = True
         End If
     End Sub
@@ -415,7 +415,7 @@ Partial Public Class XMEMO_editNew
 
     Private Sub ctm간단한화면_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm간단한화면.Click
         ctm간단한화면.Checked = Not ctm간단한화면.Checked
-        aufy(True, False)
+        F변경상태설정(True, False)
     End Sub
 
     ''' <summary>
@@ -475,7 +475,7 @@ Partial Public Class XMEMO_editNew
     End Sub
     Private Sub ctm스크롤바_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctm스크롤바.Click
         ctm스크롤바.Checked = Not ctm스크롤바.Checked
-        aufy(True, False)
+        F변경상태설정(True, False)
     End Sub
     ''' <summary>
     ''' Four menu items share this handler. It removes one marker string from the shared-user list

@@ -26,7 +26,7 @@ Partial Public Class XMEMO_editNew
 
     ''' <summary>
     ''' Highest row key seen so far in the reply listing. Any row above it counts as newly arrived;
-    ''' when auei is set, that row may trigger a body or attachment reload in aufn.
+    ''' when auei is set, that row may trigger a body or attachment reload in F덧글갱신.
     ''' </summary>
     Dim audp As Integer
 
@@ -34,7 +34,7 @@ Partial Public Class XMEMO_editNew
 
     Dim audr As String
     ''' <summary>
-    ''' audu holds the reply text from the last refresh and audv holds the full listing text. aufn
+    ''' audu holds the reply text from the last refresh and audv holds the full listing text. F덧글갱신
     ''' compares the new strings against both to decide whether anything changed.
     ''' </summary>
     Dim audu As String
@@ -47,7 +47,7 @@ Partial Public Class XMEMO_editNew
 
     Dim audy As DataTable '첨부리스트(사진)
     ''' <summary>
-    ''' Rows from the most recent aufn query, replaced on every refresh.
+    ''' Rows from the most recent F덧글갱신 query, replaced on every refresh.
     ''' </summary>
     Dim audz As DataTable
 
@@ -60,13 +60,13 @@ Partial Public Class XMEMO_editNew
 
 
     ''' <summary>
-    ''' When true, aufn reacts to newly arrived rows by reloading the body or attachments and by
+    ''' When true, F덧글갱신 reacts to newly arrived rows by reloading the body or attachments and by
     ''' raising alert flags; when false, new rows only move the high-water mark.
     ''' </summary>
     Dim auei As Boolean
     ''' <summary>
-    ''' Busy flag for aufn. The timer sets it before starting a thread and skips ticks while it is
-    ''' set. aufn clears it on every exit path so later ticks can run again.
+    ''' Busy flag for F덧글갱신. The timer sets it before starting a thread and skips ticks while it is
+    ''' set. F덧글갱신 clears it on every exit path so later ticks can run again.
     ''' </summary>
     Dim auel As Boolean
     ''' <summary>
@@ -76,11 +76,11 @@ Partial Public Class XMEMO_editNew
 
     ''' <summary>
     ''' Loads the memo row for autokey into audq and fills the caption, menu texts, option
-    ''' checkboxes, body and photo. Only the first row is used. With applyOption False, as in aufn's
+    ''' checkboxes, body and photo. Only the first row is used. With applyOption False, as in F덧글갱신's
     ''' body reload, the option string is not passed to aufg, so options already on screen stay as
     ''' they are.
     ''' </summary>
-    Private Sub aufj(ByVal applyOption As Boolean)
+    Private Sub F메모읽기(ByVal applyOption As Boolean)
         Dim adapter As OleDbDataAdapter
         Dim conn As New OleDbConnection(config.ConnStr)
         Dim sText, sOption As String
@@ -134,14 +134,14 @@ Partial Public Class XMEMO_editNew
             End If
             Try
                 ' A column that cannot be cast to Byte(), such as DBNull, lands in the Catch. Both
-                ' photo buffers are then cleared, so aufl shows nothing and aufk returns at once.
+                ' photo buffers are then cleared, so F사진표시 shows nothing and F사진열기 returns at once.
                 audj = CType(row(""), Byte())
                 auht()
             Catch ex As Exception
                 audj = Nothing
                 audk = Nothing
             End Try
-            aufl()
+            F사진표시()
             audx = Text
             row = Nothing
         Else
@@ -158,7 +158,7 @@ Partial Public Class XMEMO_editNew
     ''' named after autokey, then launches that file through the shell. If decoding or writing
     ''' fails, a message box is shown and nothing is launched.
     ''' </summary>
-    Private Sub aufk()
+    Private Sub F사진열기()
         If audj Is Nothing Then
             Return
         End If
@@ -193,7 +193,7 @@ Partial Public Class XMEMO_editNew
     ''' Image.FromStream needs its stream to stay open for the life of the image, so the stream is
     ''' not disposed here.
     ''' </summary>
-    Private Sub aufl()
+    Private Sub F사진표시()
         If audj IsNot Nothing Then
             Dim ms As New MemoryStream(audj)
             pb사진보기.Image = Image.FromStream(ms)
@@ -201,7 +201,7 @@ Partial Public Class XMEMO_editNew
     End Sub
 
     Private Sub pb사진보기_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pb사진보기.Click
-        aufk()
+        F사진열기()
     End Sub
 
     ''' <summary>
@@ -210,7 +210,7 @@ Partial Public Class XMEMO_editNew
     ''' compared with the snapshots in audu and audv to decide on reloads, alert flags, the button
     ''' caption and the form caption.
     ''' </summary>
-    Private Sub aufn(ByVal bRefresh As Boolean)
+    Private Sub F덧글갱신(ByVal bRefresh As Boolean)
         Dim nReply As Integer
         Dim bAlerted, bChanged, bReloadAttach, bReloadBody, bNewReply, bNoAlert, bFlag As Boolean
         If autokey = 0 Then
@@ -323,11 +323,11 @@ Partial Public Class XMEMO_editNew
         ' Reloads run after the loop, so they happen once per pass even when several rows ask for
         ' one.
         If bReloadBody Then
-            aufj(False)
+            F메모읽기(False)
             audd = True
         End If
         If bReloadAttach Then
-            augg()
+            F덧글색상읽기()
         End If
         ' Only the tail past the old reply text is searched. For example, if audu is 30 characters
         ' and sReplies is 45, the last 15 are checked.

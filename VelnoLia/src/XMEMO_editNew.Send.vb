@@ -313,7 +313,7 @@ Partial Public Class XMEMO_editNew
     End Sub
 
     ''' <summary>
-    ''' Reads a file into audn and posts an attachment comment through aufr. The whole read happens
+    ''' Reads a file into audn and posts an attachment comment through F덧글저장. The whole read happens
     ''' on the UI thread.
     ''' </summary>
     Private Sub AttachFileMake(ByVal FilenameX As String)
@@ -354,7 +354,7 @@ Partial Public Class XMEMO_editNew
             If fs IsNot Nothing Then fs.Close()
         End Try
 
-        aufr("파일을 첨부 : " & auds, True)
+        F덧글저장("파일을 첨부 : " & auds, True)
         tb발신문자.Text = "" '입력중인문장 지우기
         Cursor = Cursors.Arrow
 
@@ -402,7 +402,7 @@ Partial Public Class XMEMO_editNew
 
             ' The attachment comment is posted only after the read succeeds; on failure nothing is
             ' posted.
-            aufr("파일을 첨부 : " & auds, True)
+            F덧글저장("파일을 첨부 : " & auds, True)
             tb발신문자.Text = "" '입력중인문장 지우기
             Exit Sub
 
@@ -618,8 +618,8 @@ Partial Public Class XMEMO_editNew
 
         db.Close()
 
-        ' aufn(False) runs only after the delete has completed.
-        aufn(False)
+        ' F덧글갱신(False) runs only after the delete has completed.
+        F덧글갱신(False)
 
 
     End Sub
@@ -641,8 +641,8 @@ Partial Public Class XMEMO_editNew
         End If
 
 
-        ' Typed comments and attachment notices both post through aufr.
-        aufr(tmp_txt, True)
+        ' Typed comments and attachment notices both post through F덧글저장.
+        F덧글저장(tmp_txt, True)
 
     End Sub
 
