@@ -69,8 +69,8 @@ Partial Public Class XORDER
         ' A single log entry is written after all updates and carries the total count, not one
         ' entry per row.
         F작업로그기록(oconn, "주문수정(AR) 삭제 " & autm & " " & ar.Count & "건", "우편주문삭제", False, "", 0, "")
-        auur()
-        auut("")
+        F주문목록읽기()
+        F주문내역읽기("")
         oconn.Close()
         Me.Cursor = Cursors.Arrow
 
@@ -129,7 +129,7 @@ Partial Public Class XORDER
     End Sub
 
     Private Sub bt읽기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt읽기.Click
-        auur() : auut("")
+        F주문목록읽기() : F주문내역읽기("")
     End Sub
 
     Private Sub bt공란삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt공란삭제.Click
@@ -147,7 +147,7 @@ Partial Public Class XORDER
         ocmd.ExecuteNonQuery()
         oconn.Close()
 
-        auur() : auut("")
+        F주문목록읽기() : F주문내역읽기("")
 
     End Sub
 
@@ -178,8 +178,8 @@ Partial Public Class XORDER
         ocmd.Parameters.AddWithValue("?", 패킹번호)
         ocmd.ExecuteNonQuery()
         oconn.Close()
-        auur()
-        auut("")
+        F주문목록읽기()
+        F주문내역읽기("")
 
     End Sub
 
@@ -232,8 +232,8 @@ Partial Public Class XORDER
             ocmd.ExecuteNonQuery()
         Next
         oconn.Close()
-        auur()
-        auut("")
+        F주문목록읽기()
+        F주문내역읽기("")
         Me.Cursor = Cursors.Arrow
 
     End Sub
@@ -286,7 +286,7 @@ Partial Public Class XORDER
                 ' DefaultView(0) throws, and the empty Catch ignores it.
                 oda.Fill(odt)
                 '주어진 행번호 보여주기
-                auuu(odt.DefaultView(0), iROW)
+                F행쓰기(odt.DefaultView(0), iROW)
             Catch ex
             End Try
             Me.Cursor = Cursors.Arrow
@@ -299,7 +299,7 @@ Partial Public Class XORDER
     Private Sub ctm완료된내역숨기기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm완료된내역숨기기.Click
         ' The menu check state is the switch that the reload reads to hide completed entries.
         ctm완료된내역숨기기.Checked = Not ctm완료된내역숨기기.Checked
-        auur() : auut("")
+        F주문목록읽기() : F주문내역읽기("")
     End Sub
 
     '송장이 달린거
@@ -354,8 +354,8 @@ Partial Public Class XORDER
         Next
         oconn.Close()
 
-        auur()
-        auut("")
+        F주문목록읽기()
+        F주문내역읽기("")
         Me.Cursor = Cursors.Arrow
 
     End Sub

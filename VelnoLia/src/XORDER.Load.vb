@@ -12,7 +12,7 @@ Partial Public Class XORDER
     Private autm As String
     Private autn As String
     ''' <summary>
-    ''' autv becomes True only after the first auur call in Load, immediately before bt검색_Click runs, so
+    ''' autv becomes True only after the first F주문목록읽기 call in Load, immediately before bt검색_Click runs, so
     ''' it stays False during that first listing.
     ''' </summary>
     Private autv As Boolean
@@ -26,7 +26,7 @@ Partial Public Class XORDER
     Private auua As fp유틸
 
     ''' <summary>
-    ''' Load must define both grids' columns before auur fills them, and it starts the timer only at
+    ''' Load must define both grids' columns before F주문목록읽기 fills them, and it starts the timer only at
     ''' the very end, once everything is set up.
     ''' </summary>
     Private Sub XORDER_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -175,12 +175,12 @@ Partial Public Class XORDER
         ctm거래처수정.Enabled = BooIF(Me.WORK = 2, True, False) AndAlso BooIF(cfg숫자(CustomStr(27574), CustomStr(27588), "") = 1, True, False)
 
 
-        ' The required order is to select a sort entry, restore the saved layout (auuq: it may pick
-        ' another sort entry, the dates and the options auur lists by), list with auur, raise autv,
+        ' The required order is to select a sort entry, restore the saved layout (F화면설정읽기: it may pick
+        ' another sort entry, the dates and the options F주문목록읽기 lists by), list with F주문목록읽기, raise autv,
         ' and then run bt검색_Click with the Load arguments.
         Me.cb정렬.SelectedIndex = 0
-        Me.auuq()
-        Me.auur()
+        Me.F화면설정읽기()
+        Me.F주문목록읽기()
         Me.autv = True
         Me.bt검색_Click(sender, e)
         Me.bt인쇄.Text = CustomStr(27594) & Me.autm & CustomStr(27606)

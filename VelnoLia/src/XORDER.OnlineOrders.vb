@@ -56,7 +56,7 @@ Partial Public Class XORDER
         Next
         auuj = New DataTable
         adapter.Fill(auuj)
-        ' auui and autg are reset on every call; autg is overwritten per row later in auwa.
+        ' auui and autg are reset on every call; autg is overwritten per row later in F입고전표생성.
         auui = 0
         autg = 0 '공동:0
         ' When no XORDERS row matches, nothing is written, and the message below reports 0.
@@ -70,14 +70,14 @@ Partial Public Class XORDER
                 + "  and  구매처  =  " + CStr(aute) _
                 + "  and  온라인수주번호  =  " + CStr(auuh)
             auue = auud.ExecuteReader
-            ' Only the first matching header is used. Its JUNNO, 전표1 and 전표2 go to auwa, which
+            ' Only the first matching header is used. Its JUNNO, 전표1 and 전표2 go to F입고전표생성, which
             ' copies the slip texts into the new header.
             If auue.Read Then
                 junNo = NullToStr(auue("JUNNO"))
                 slip1 = NullToStr(auue("전표1"))
                 slip2 = NullToStr(auue("전표2"))
                 applied = False
-                auwa(conn, orderNo, junNo, applied, slip1, slip2, vatFlag, kindFlag)
+                F입고전표생성(conn, orderNo, junNo, applied, slip1, slip2, vatFlag, kindFlag)
                 If applied Then appliedCount += 1
             End If
             auue.Close()
@@ -102,7 +102,7 @@ Partial Public Class XORDER
     ''' OJHEADNO header and stamps OJJUNLIST. applied becomes True only if at least one row is
     ''' written.
     ''' </summary>
-    Private Sub auwa(ByVal conn As OleDbConnection,
+    Private Sub F입고전표생성(ByVal conn As OleDbConnection,
                      ByVal orderNo As String,
                      ByVal junNo As Integer,
                      ByRef applied As Boolean,
@@ -355,10 +355,10 @@ Partial Public Class XORDER
         End Try
     End Sub
     Private Sub cb온라인수주_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb온라인수주.SelectedIndexChanged
-        ' The handler does nothing unless autv is True; otherwise it calls auur and then auut with
+        ' The handler does nothing unless autv is True; otherwise it calls F주문목록읽기 and then F주문내역읽기 with
         ' an empty string, in that order.
         If Not autv Then Exit Sub
-        auur()
-        auut("")
+        F주문목록읽기()
+        F주문내역읽기("")
     End Sub
 End Class

@@ -48,7 +48,7 @@ Partial Public Class XORDER
         dt = New DataTable
         Ds.Fill(dt)
         ' If no row matches nSerial, nothing is written, the autl table is left alone, and neither
-        ' auvu nor the message runs.
+        ' F주문품목요약 nor the message runs.
         If dt.Rows.Count > 0 Then
             With dt.Rows(0)
                 .Item(9000052) = str
@@ -69,7 +69,7 @@ Partial Public Class XORDER
                 Ds.Update(Dt2)
             End If
 
-            auvu()
+            F주문품목요약()
             Call MsgBox(9000064, MsgBoxStyle.OkOnly)
         End If
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class XORDER
     ''' Copies one data row into row nRow of fpS, looking up each column by its header through auua,
     ''' so the column order on the sheet can change freely.
     ''' </summary>
-    Private Sub auuu(ByVal drv As DataRowView, ByVal nRow As Integer)
+    Private Sub F행쓰기(ByVal drv As DataRowView, ByVal nRow As Integer)
         With fpS
             .Cells(nRow, auua.pos("index")).Text = NullToStr(drv("seq"))
             .Cells(nRow, auua.pos("일자")).Text = NullToStr(drv("appdate"))
@@ -272,9 +272,9 @@ Partial Public Class XORDER
         End If
         If Item.ShowDialog() = DialogResult.OK Then
             autx = Item.n커서위치 : auty = Item.NewCode
-            ' In the single-line If, the Else branch contains both auur() and auut(""). Per-order
-            ' mode calls only auvu().
-            If ck건별조회.Checked Then auvu() Else auur() : auut("")
+            ' In the single-line If, the Else branch contains both F주문목록읽기() and F주문내역읽기(""). Per-order
+            ' mode calls only F주문품목요약().
+            If ck건별조회.Checked Then F주문품목요약() Else F주문목록읽기() : F주문내역읽기("")
         End If
         Item.Dispose()
         tm온라인주문신청.Start()
@@ -300,9 +300,9 @@ Partial Public Class XORDER
         End If
         If Item.ShowDialog() = DialogResult.OK Then
             autx = Item.n커서위치 : auty = Item.NewCode
-            ' Reloads by the same route as after an add: auvu() in per-order mode, otherwise
-            ' auur() followed by auut("").
-            If ck건별조회.Checked Then auvu() Else auur() : auut("")
+            ' Reloads by the same route as after an add: F주문품목요약() in per-order mode, otherwise
+            ' F주문목록읽기() followed by F주문내역읽기("").
+            If ck건별조회.Checked Then F주문품목요약() Else F주문목록읽기() : F주문내역읽기("")
         End If
         Item.Dispose()
         tm온라인주문신청.Start()

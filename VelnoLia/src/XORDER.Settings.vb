@@ -21,7 +21,7 @@ Partial Public Class XORDER
     ''' util.cfgRead(auts, autr, ""), using autr as the fallback. Nothing happens unless
     ''' e6EgGHlmH(20816) returns True.
     ''' </summary>
-    Private Sub auuq()
+    Private Sub F화면설정읽기()
         If e6EgGHlmH(20816) Then
             autq = util.cfgRead(autp, auto, "")
             ' Characters 1 to 18 hold form geometry and column widths start at character 19. A
@@ -93,9 +93,9 @@ Partial Public Class XORDER
     ''' <summary>
     ''' Fills FpGTITS with one row per online order in the dt1–dt2 range that has at least one
     ''' matching work-order row. The orders go into auuc and the work orders into WorkDT. The
-    ''' work-order quantities are totalled per order, and the order's status is coloured by auus.
+    ''' work-order quantities are totalled per order, and the order's status is coloured by F주문상태표시.
     ''' </summary>
-    Private Sub auur()
+    Private Sub F주문목록읽기()
         If e6EgGHlmH(20820) Then
             '【온라인수주】
             Dim da As OleDb.OleDbDataAdapter
@@ -117,7 +117,7 @@ Partial Public Class XORDER
             Dim DGTT As Integer = util.IntIF(WORK = 1, 13, 21)
 
 
-            ' Both dates are kept in fields as text, so the queries and auut share the same range
+            ' Both dates are kept in fields as text, so the queries and F주문내역읽기 share the same range
             ' format.
             autj = util.DTOC(dt1.Value, False, 0)
             autk = util.DTOC(dt2.Value, False, 0)
@@ -176,7 +176,7 @@ Partial Public Class XORDER
                                 ' Every cell is located by column name through autz.pos, so the
                                 ' column order in the grid does not matter here.
                                 .Cells(r1, autz.pos(eaFkVdCf4(3837260), True, True)).Text = KEY
-                                Call auus(r1, util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837272))))
+                                Call F주문상태표시(r1, util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837272))))
                                 .Cells(r1, autz.pos(eaFkVdCf4(3837284), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837294)))
                                 .Cells(r1, autz.pos(eaFkVdCf4(3837310), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837322)))
                                 .Cells(r1, autz.pos(eaFkVdCf4(3837340), True, True)).Text = 지시코드
@@ -211,7 +211,7 @@ Partial Public Class XORDER
     ''' known codes each get a fixed text and colour, and two of them share PaleTurquoise. Any other
     ''' code is shown as-is and its background is left untouched.
     ''' </summary>
-    Private Sub auus(a As Integer, b As String)
+    Private Sub F주문상태표시(a As Integer, b As String)
         If e6EgGHlmH(20824) Then
             Select Case b
                 Case eaFkVdCf4(3837694)
@@ -236,7 +236,7 @@ Partial Public Class XORDER
     End Sub
 
     '【온라인수주】
-    Private Sub auut(a As String)
+    Private Sub F주문내역읽기(a As String)
         ' Loads order lines for the dt1–dt2 range into auub and lists them in fpS, then reselects
         ' a row. Argument a is the order key used in single-order mode. When a is empty, the key
         ' comes from the first row of FpGTITS.
@@ -260,7 +260,7 @@ Partial Public Class XORDER
             End If
             Dim DGTT As Integer = util.IntIF(WORK = 1, 13, 21)
 
-            ' Uses the same date text and autl as the order query in auur, so both grids cover the
+            ' Uses the same date text and autl as the order query in F주문목록읽기, so both grids cover the
             ' same range.
             sql = eaFkVdCf4(3838058) & autl & eaFkVdCf4(3838454) & autj & eaFkVdCf4(3838954) & autk & eaFkVdCf4(3838992) & 검색사건 & eaFkVdCf4(3838998)
             da = New OleDb.OleDbDataAdapter(sql, objConn) : auub = New DataTable : da.Fill(auub)
@@ -287,7 +287,7 @@ Partial Public Class XORDER
             With Me
                 For i = 0 To auub.DefaultView.Count - 1
                     ' Grid row i is filled from view row i, so grid order follows the view order.
-                    auuu(auub.DefaultView(i), i)
+                    F행쓰기(auub.DefaultView(i), i)
                 Next
                 ' Runs after every row is filled, called with placeholder sender and arguments.
                 cb정렬_SelectedIndexChanged(New Object, New System.EventArgs)

@@ -26,7 +26,7 @@ Partial Public Class XORDER
     Private fG As fp유틸
     Private fS As fp유틸
     ''' <summary>
-    ''' Item rows filled by auut and summed by auvu.
+    ''' Item rows filled by F주문내역읽기 and summed by F주문품목요약.
     ''' </summary>
     Private tbl품목 As DataTable
     ''' <summary>
@@ -156,7 +156,7 @@ Partial Public Class XORDER
         ' The 발주번호 text is converted to Integer, so it must be numeric; the number is pasted
         ' directly into the query as the key.
         misu = FpGTITS.Cells(R1, fG.pos("발주번호", True, True)).Text
-        ' Only rows whose 출하번호 begins with "O" are looked up and passed on to auus.
+        ' Only rows whose 출하번호 begins with "O" are looked up and passed on to F주문상태표시.
         If aK = "O" Then
             Dim conn As New System.Data.OleDb.OleDbConnection(ConnStr)
             Dim sSql As String
@@ -178,7 +178,7 @@ Partial Public Class XORDER
                     mRow.Item("미수") = "Y"
                     mda.Update(mTbl)
                 End If
-                Call auus(R1, NullToStr(mRow.Item("발주현황")))
+                Call F주문상태표시(R1, NullToStr(mRow.Item("발주현황")))
                 mRow = Nothing
             End If
 
@@ -187,19 +187,19 @@ Partial Public Class XORDER
     End Sub
 
     Private Sub FpGTIT_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles FpGTIT.EnterCell
-        Call auvu()
+        Call F주문품목요약()
     End Sub
     ''' <summary>
     ''' Loads the items of the active row's order and writes their summary back into that row.
     ''' </summary>
-    Private Sub auvu()
+    Private Sub F주문품목요약()
         If FpGTITS.RowCount = 0 Then Exit Sub
         Dim sNo, nRow As String
         Dim nEnqty, nQty, nSales As Decimal
         Dim R, R1 As Integer
         R = FpGTITS.ActiveRowIndex
         sNo = FpGTITS.Cells(R, fG.pos("발주번호", True, True)).Text
-        auut(sNo)
+        F주문내역읽기(sNo)
         ' Example: three items with EnQty 2, 3 and 5 give 10. The first item's name followed by "
         ' 외" becomes the row label.
         For R1 = 0 To tbl품목.DefaultView.Count - 1
@@ -264,8 +264,8 @@ Partial Public Class XORDER
 
 
                 If MsgBox("온라인 신착건이 발생했습니다. 조회하시겠습니까?", vbYesNo, "알림") = vbYes Then
-                    auur()
-                    auut("")
+                    F주문목록읽기()
+                    F주문내역읽기("")
                 End If
                 ' Shows at most one prompt per tick, for the first unmatched company in name
                 ' order.
@@ -394,8 +394,8 @@ Partial Public Class XORDER
                     주문처 = NullToStr(xRS.Item("주문처"))
                     성공 = False
                     '---------------------------------------------------------------------------------------------
-                    auwa(conn, Adate, iREC, 성공, 거래처, 주문처, False, nV)
-                    ' nOK counts only the bookings that auwa reports as successful, and this count
+                    F입고전표생성(conn, Adate, iREC, 성공, 거래처, 주문처, False, nV)
+                    ' nOK counts only the bookings that F입고전표생성 reports as successful, and this count
                     ' appears in the final message.
                     If 성공 Then
                         nOK += 1
