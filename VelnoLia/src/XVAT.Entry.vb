@@ -6,21 +6,21 @@ Partial Public Class XVAT
 #Region "신규 수정취소"
 
     ''' <summary>
-    ''' Saving is handed entirely to avlg; this handler does no checks of its own.
+    ''' Saving is handed entirely to F계산서저장; this handler does no checks of its own.
     ''' </summary>
     Private Sub XVAT_bt저장_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt저장.Click
-        avlg()
+        F계산서저장()
     End Sub
 
     Private Sub XVAT_bt입력취소_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt입력취소.Click
         ' When avis is "신규" the cancel goes through without a prompt; otherwise it only goes ahead
         ' if the user answers Yes.
         If avis = "신규" OrElse MsgBox("입력상태를 취소합니다.", MsgBoxStyle.YesNo, "입력취소") = MsgBoxResult.Yes Then
-            ' Cancelling returns to the first tab and re-enables it, calls avkj(True), then
+            ' Cancelling returns to the first tab and re-enables it, calls F버튼사용설정(True), then
             ' disables TabPage2.
             TabControl1.SelectedIndex = 0
             TabPage1.Enabled = True
-            avkj(True)
+            F버튼사용설정(True)
             TabPage2.Enabled = False
         End If
     End Sub
@@ -251,10 +251,10 @@ Partial Public Class XVAT
 
         End If
 
-        ' The split checkbox is usable only under 비과세. avlu then re-totals the sheet, so after a
+        ' The split checkbox is usable only under 비과세. F시트합계 then re-totals the sheet, so after a
         ' 면세/영세 switch the totals carry zero tax.
         ck비과세나누기.Enabled = rd비과세.Checked
-        avlu(FpS매출)
+        F시트합계(FpS매출)
 
     End Sub
 
@@ -478,9 +478,9 @@ Partial Public Class XVAT
                 .Cells(10, 17).Text = util.TRG(세액총계, config.xxPICGUM)
                 .Cells(18, 0).Text = util.TRG(공급가액총계 + 세액총계, config.xxPICGUM)
             Else
-                ' Without the unissued option, the summary is rebuilt by avlu from all four detail
+                ' Without the unissued option, the summary is rebuilt by F시트합계 from all four detail
                 ' rows.
-                avlu(FpS매출)
+                F시트합계(FpS매출)
             End If
         End With
     End Sub
@@ -490,7 +490,7 @@ Partial Public Class XVAT
     ''' tax (10,17) and their sum (18,0). For example, supply 1000 and 2000 with tax 100 and 200
     ''' give 3000, 300 and 3300.
     ''' </summary>
-    Private Sub avlu(ByVal sheet As FarPoint.Win.Spread.SheetView)
+    Private Sub F시트합계(ByVal sheet As FarPoint.Win.Spread.SheetView)
 
         ' Both totals are form fields that persist between calls, so they are zeroed before each
         ' re-summing.

@@ -120,7 +120,7 @@ Partial Public Class XVAT
                     Case Else
                 End Select
                 '매출 셀색깔변환
-                avlu(FpS매출)
+                F시트합계(FpS매출)
                 Fp매출.EditMode = True
             ElseIf stRow = 2 And stCol = 20 Then
                 Dim stID As String

@@ -54,7 +54,7 @@ Partial Public Class XVAT
             Dim i As Integer
 
             ' Layout string: height in chars 1-4, width in 5-8, top in 9-13, left in 14-18, then 3
-            ' chars per grid column from char 19. avkf reads these same positions back.
+            ' chars per grid column from char 19. F화면배치적용 reads these same positions back.
             s설정 &= drSTR(Me.Height, 4)
             s설정 &= drSTR(Me.Width, 4)
             s설정 &= drSTR(Me.Top, 5)
@@ -62,27 +62,27 @@ Partial Public Class XVAT
             For i = 0 To fpS.Columns.Count - 1
                 s설정 &= drSTR(fpS.Columns(i).Width, 3)
             Next
-            ' Compared with the string avkf loaded, so an unchanged layout is not rewritten.
+            ' Compared with the string F화면배치적용 loaded, so an unchanged layout is not rewritten.
             If avif <> s설정 Then cfg(avie, s설정)
 
             s설정 = ""
-            ' Options string: sort index in chars 1-2, then the two dates. avkf reads these as 10
+            ' Options string: sort index in chars 1-2, then the two dates. F화면배치적용 reads these as 10
             ' chars each (3-12 and 13-22).
             s설정 &= STRZERO(cb정렬.SelectedIndex, 2)
 
             s설정 &= DTOC4(dt1.Value, False) & DTOC4(dt2.Value, False)
 
-            ' avkf reads the valid-only flag from char 23. The collected-amount flag is still
-            ' written next, but avkf always unchecks it on load.
+            ' F화면배치적용 reads the valid-only flag from char 23. The collected-amount flag is still
+            ' written next, but F화면배치적용 always unchecks it on load.
             s설정 &= StrIF(ck유효건.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867026), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867032))
             s설정 &= StrIF(ck수금액기준.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867038), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867044))
 
-            ' The tab code avkf read from char 25 is written back unchanged.
+            ' The tab code F화면배치적용 read from char 25 is written back unchanged.
             s설정 &= avip
 
             s설정 &= StrIF(ck전자신고예정포함.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867050), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867056))
             s설정 &= StrIF(ck최근설정기억.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867062), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867068)) 'ck최근설정기억
-            ' Padded to 40 chars, so the today flag after it lands at char 68, where avkf looks
+            ' Padded to 40 chars, so the today flag after it lands at char 68, where F화면배치적용 looks
             ' for it.
             s설정 &= ASPACE(avjo, 40)
             s설정 &= StrIF(ck오늘까지.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867074), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867080)) 'ck오늘까지
@@ -118,7 +118,7 @@ Partial Public Class XVAT
             F로딩초기화()
 
             ' Setup must finish first, because F읽기 fills the list using the sort, date and filter
-            ' values that avkf restored.
+            ' values that F화면배치적용 restored.
             Call F읽기("")
             bt인증서상태.Text = VatUtil.P전자계산서_만료일_상태()
             ' The certificate status button turns red when drAT returns 0 for its status text.
@@ -139,7 +139,7 @@ Partial Public Class XVAT
             avki()
             avkh(Fp매출, FpS매출, True)
 
-            ' The sort list has to be filled before avkf runs, because avkf applies the saved
+            ' The sort list has to be filled before F화면배치적용 runs, because F화면배치적용 applies the saved
             ' index only if it is less than Items.Count.
             cb정렬.DataSource = {enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867094), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867112), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867126), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867136), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867148), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867160), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867168), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867180), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867190), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867202), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867220), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867240)}
             avkg()
@@ -212,7 +212,7 @@ Partial Public Class XVAT
             avjm = bt불러오기.BackColor
 
             ' Restores the saved layout and options instead of resetting them to defaults.
-            avkf(False)
+            F화면배치적용(False)
 
             '추가 수정 버튼 중 추가버튼을 안보이게
             bt추가.Visible = is데모용량범위내(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867298), "")
@@ -239,7 +239,7 @@ Partial Public Class XVAT
     ''' When b초기화 is True, or no layout has been saved, it applies the defaults avid and avih.
     ''' Otherwise it applies the saved strings.
     ''' </summary>
-    Private Sub avkf(ByVal b초기화 As Boolean)
+    Private Sub F화면배치적용(ByVal b초기화 As Boolean)
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(21060) Then
 
             avif = cfgRead(avie, "", "")

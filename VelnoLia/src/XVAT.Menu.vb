@@ -280,7 +280,7 @@ Partial Public Class XVAT
     ''' minute, and the last two characters are appended with no label. A blank input returns an
     ''' empty string.
     ''' </summary>
-    Private Function avnx(ByVal asValue As String) As String
+    Private Function F일시표시(ByVal asValue As String) As String
         If asValue.Trim.Length = 0 Then Return ("")
         Dim qt As New System.Text.StringBuilder()
         qt.Append(util.SUBS(asValue, 1, 4))
@@ -344,7 +344,7 @@ Partial Public Class XVAT
     ''' Copies row r of fpS back into the entry fields. After each group of controls is set, the
     ''' matching handler is called directly with a placeholder sender and empty arguments.
     ''' </summary>
-    Private Sub avoa(ByVal r As Integer)
+    Private Sub F입력란채우기(ByVal r As Integer)
         tb당초승인번호.Text = fpS.Cells(r, f.pos("당초승인번호", True, True)).Text
         dt작성.Value = util.CTOD(fpS.Cells(r, f.pos("작성일자", True, True)).Text)
         av작성일자이전(New Object, New System.EventArgs)

@@ -11,7 +11,7 @@ Partial Public Class XVAT
 	''' are written over whatever those calls left in the same cells. Every source column is found
 	''' through f.pos by name, not by a fixed index.
 	''' </summary>
-	Private Sub avob(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal row As Integer)
+	Private Sub F수정시트채우기(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal row As Integer)
 
         ' Only the first five characters of this field are kept, through util.drLEFT.
         sheet.Cells(0, 26).Text = util.drLEFT(fpS.Cells(row, f.pos(StringPool.Decode(3911638), True, True)).Text, 5)
@@ -60,9 +60,9 @@ Partial Public Class XVAT
 
         sheet.Cells(10, 25).Text = fpS.Cells(row, f.pos(StringPool.Decode(3912064), True, True)).Text
 
-        ' avof reads cell (10,25) of this form's own FpS매출, not the sheet passed in, so this call
+        ' F수정컨트롤설정 reads cell (10,25) of this form's own FpS매출, not the sheet passed in, so this call
         ' refreshes the enabled state of this form's amendment controls.
-        avof()
+        F수정컨트롤설정()
 
         ' The first 12 characters of this field are passed to avmj together with the target sheet.
         avmj(sheet, util.drLEFT(fpS.Cells(row, f.pos(StringPool.Decode(3912086), True, True)).Text, 12), False)
@@ -110,8 +110,8 @@ Partial Public Class XVAT
         sheet.Cells(18, 15).Text = util.TRG(util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912238), True, True)).Value, True), config.xxPICGUM, StringPool.Decode(3912246))
         sheet.Cells(18, 20).Text = util.TRG(util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912252), True, True)).Value, True), config.xxPICGUM, StringPool.Decode(3912264))
 
-        ' avlu runs last, after every cell of the sheet has been filled.
-        avlu(sheet)
+        ' F시트합계 runs last, after every cell of the sheet has been filled.
+        F시트합계(sheet)
     End Sub
 
     ''' <summary>
@@ -207,13 +207,13 @@ Partial Public Class XVAT
             ' avkh's last argument: False for the first sheet, True for the second.
             avkh(BB.Fp수정1, BB.Fp수정1S, False)
             avkh(BB.Fp수정2, BB.Fp수정2S, True)
-            avkm(BB.Fp수정1S)
-            avkm(BB.Fp수정2S)
-            avkl(BB.Fp수정1S)
-            avkl(BB.Fp수정2S)
-            avoa(i)
+            F시트지우기(BB.Fp수정1S)
+            F시트지우기(BB.Fp수정2S)
+            F시트꾸미기(BB.Fp수정1S)
+            F시트꾸미기(BB.Fp수정2S)
+            F입력란채우기(i)
 
-            ' Locked only stops the user from editing cell (10,25). avob can still write it below.
+            ' Locked only stops the user from editing cell (10,25). F수정시트채우기 can still write it below.
             BB.Fp수정1S.Cells(10, 25).Locked = True
             BB.Fp수정2S.Cells(10, 25).Locked = True
 
@@ -258,13 +258,13 @@ Partial Public Class XVAT
             BB.dt거래4.Value = dt거래4.Value
 
             ' The CheckedChanged handlers are called directly on each sheet after the radio states
-            ' are copied, and before avob, so avob's values are written last.
+            ' are copied, and before F수정시트채우기, so F수정시트채우기's values are written last.
             BB.rd과세CheckedChanged(BB.Fp수정1S, StringPool.Decode(3912772))
             BB.rd과세CheckedChanged(BB.Fp수정2S, StringPool.Decode(3912778))
             BB.rd공란CheckedChanged(BB.Fp수정1S)
             BB.rd공란CheckedChanged(BB.Fp수정2S)
-            avob(BB.Fp수정1S, i)
-            avob(BB.Fp수정2S, i)
+            F수정시트채우기(BB.Fp수정1S, i)
+            F수정시트채우기(BB.Fp수정2S, i)
 
             Me.Cursor = Cursors.Arrow
             ' After filling, cell (2,4) of the second sheet must equal c사업자번호. Otherwise a message
@@ -290,12 +290,12 @@ Partial Public Class XVAT
     End Sub
 
     ''' <summary>
-    ''' Any exception from avof is swallowed, so closing a combo or changing its choice never
+    ''' Any exception from F수정컨트롤설정 is swallowed, so closing a combo or changing its choice never
     ''' raises an error.
     ''' </summary>
     Private Sub Fp매출_ComboCloseUp(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles Fp매출.ComboCloseUp, Fp매출.ComboSelChange
         Try
-            avof()
+            F수정컨트롤설정()
         Catch ex As Exception
         End Try
     End Sub
@@ -305,7 +305,7 @@ Partial Public Class XVAT
     ''' a nonzero number. For example, text starting with "1" enables them, and text that drVAL
     ''' reads as 0 disables them.
     ''' </summary>
-    Private Sub avof()
+    Private Sub F수정컨트롤설정()
         Dim B수정분 As Boolean
         Dim i종류 As Integer
         i종류 = util.drVAL(util.drLEFT(FpS매출.Cells(10, 25).Text, 1), True)

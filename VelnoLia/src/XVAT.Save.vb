@@ -10,7 +10,7 @@ Partial Public Class XVAT
     ''' All field checks run before the connection opens, so their early returns have nothing to
     ''' close. Once CNN is open, every abort path closes it before returning.
     ''' </summary>
-    Private Function avlg() As Integer
+    Private Function F계산서저장() As Integer
 
         Dim i, jjk As Integer
         Dim temp(), temp1, temp2, k As String
@@ -101,9 +101,9 @@ Partial Public Class XVAT
             End If
         End If
 
-        ' avlu runs only after every field check has passed, and before any value is read into the
+        ' F시트합계 runs only after every field check has passed, and before any value is read into the
         ' command.
-        avlu(FpS매출)
+        F시트합계(FpS매출)
 
         ' avjo is rebuilt from empty each save: a two-digit receipt code, then a two-digit
         ' tax-type code, then three util.DTOC date strings. For example, rd영수 with rd과세 checked

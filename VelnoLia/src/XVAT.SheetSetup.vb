@@ -4,23 +4,23 @@ Partial Public Class XVAT
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' avkm resets this to 0 along with avhf whenever the sheet's input cells are cleared.
+    ''' F시트지우기 resets this to 0 along with avhf whenever the sheet's input cells are cleared.
     ''' </summary>
     Private avhe As Integer
     Private avhf As String
     ''' <summary>
-    ''' Prefix text that rd매출_CheckedChanged sets on each sales/purchases switch. avkl puts it in the sheet title
-    ''' and rd매출_CheckedChanged puts it in the tab caption, so rd매출_CheckedChanged must run before avkl.
+    ''' Prefix text that rd매출_CheckedChanged sets on each sales/purchases switch. F시트꾸미기 puts it in the sheet title
+    ''' and rd매출_CheckedChanged puts it in the tab caption, so rd매출_CheckedChanged must run before F시트꾸미기.
     ''' </summary>
     Private avic As String
     ''' <summary>
-    ''' Compared against fixed strings in avkj to decide which save and registration buttons are
+    ''' Compared against fixed strings in F버튼사용설정 to decide which save and registration buttons are
     ''' enabled.
     ''' </summary>
     Private avis As String
     ''' <summary>
     ''' aviy through avje are the item-row columns (rows 13 to 16) that avki copies into avjf: item,
-    ''' spec, quantity, unit price, supply, VAT and remark, where avob writes them.
+    ''' spec, quantity, unit price, supply, VAT and remark, where F수정시트채우기 writes them.
     ''' </summary>
     Private aviy As Integer = 2
     Private aviz As Integer = 8
@@ -99,7 +99,7 @@ Partial Public Class XVAT
     ''' Only the tab radio buttons follow the enable argument. The four buttons below get their
     ''' state from avis, the menu item and the sales choice whatever the argument is.
     ''' </summary>
-    Private Sub avkj(ByVal enable As Boolean)
+    Private Sub F버튼사용설정(ByVal enable As Boolean)
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21076) Then
             Return
         End If
@@ -200,7 +200,7 @@ Partial Public Class XVAT
     ''' in cell (0,0) from avic plus a tax-free or taxable suffix, and the labels in row 2 at
     ''' columns 0 and 16 from sales or purchases.
     ''' </summary>
-    Private Sub avkl(ByVal sheet As SheetView)
+    Private Sub F시트꾸미기(ByVal sheet As SheetView)
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21084) Then
             Return
         End If
@@ -236,7 +236,7 @@ Partial Public Class XVAT
     ''' Blanks every cell listed in avjf, so it clears nothing unless avki has filled the list. It
     ''' then resets avhe, avhf and the customer code label and text box.
     ''' </summary>
-    Private Sub avkm(ByVal sheet As SheetView)
+    Private Sub F시트지우기(ByVal sheet As SheetView)
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21088) Then
             Return
         End If

@@ -13,7 +13,7 @@ Partial Public Class XVAT
     ''' </summary>
     Private isDirty As Boolean
     ''' <summary>
-    ''' Rows the last save's statement (avlg) stored.
+    ''' Rows the last save's statement (F계산서저장) stored.
     ''' </summary>
     Private avlk As Integer
 
@@ -43,16 +43,16 @@ Partial Public Class XVAT
     End Function
 
     ''' <summary>
-    ''' Saves the invoice on the entry sheet as bt저장 does (avlg) and answers how many rows that save
+    ''' Saves the invoice on the entry sheet as bt저장 does (F계산서저장) and answers how many rows that save
     ''' stored: 0 when one of its checks stopped it or its statement failed.
     ''' </summary>
     Private Function mu전자계산서인증관련저장() As Integer
-        avlk = 0 : avlg()
+        avlk = 0 : F계산서저장()
         Return avlk
     End Function
 
     ''' <summary>
-    ''' The list grid's columns from the invoice layout (F043): built while loading, before avkf sets their
+    ''' The list grid's columns from the invoice layout (F043): built while loading, before F화면배치적용 sets their
     ''' widths and F읽기 fills them (avkg), and again after the layout is changed (F칼럼리셋).
     ''' </summary>
     Private Sub avkg()
