@@ -15,7 +15,7 @@ Partial Public Class frm최근거래가격표
 
     ''' <summary>
     ''' Reads and clamps settings, picks rug, and can total a year of sales. It then titles the
-    ''' window and appends rows to FpS through ruq, rur, rus, ruu or rut. Finally it selects the
+    ''' window and appends rows to FpS through ruq, rur, F최근거래내역읽기, ruu or F최종단가선택. Finally it selects the
     ''' first visible row.
     ''' </summary>
     Public Sub Compute()
@@ -127,11 +127,11 @@ Partial Public Class frm최근거래가격표
         ' Runs with the menu flag on, or for rug 8 or 23 even with it off.
         If Me.is메뉴창띄우기 Or (rug = 8 Or rug = 23) Then
             If rug = 23 And Me.mSa > 0 Then
-                Me.rus(conn)
+                Me.F최근거래내역읽기(conn)
             ElseIf dt복수품목용_일반_사원최종거래단가 Is Nothing Then
                 Me.ruu(conn)
             Else
-                Me.rut(conn, dt복수품목용_일반_사원최종거래단가)
+                Me.F최종단가선택(conn, dt복수품목용_일반_사원최종거래단가)
             End If
         End If
         conn.Close()

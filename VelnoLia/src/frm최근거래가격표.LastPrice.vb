@@ -52,7 +52,7 @@ Partial Public Class frm최근거래가격표
         sSQL1 = ""
         sSQL1 = UNION_ALL_전표(rtw, rtx, sSQL1, -1)
         ' DECODE takes 외화금액 when it is present and falls back to 금액 when it is null. 총액 and 세액 are
-        ' quantity-weighted sums, so rut can divide them by 수량 to get a unit value.
+        ' quantity-weighted sums, so F최종단가선택 can divide them by 수량 to get a unit value.
         sSQL1 = "SELECT INTEGER(거래형태) AS 거래순번,전표.매입매출,sum(수량) as 수량,sum(DECODE(외화금액,null,금액,외화금액)) as 금액,sum(수량*단가) as 총액,sum(수량*세액) as 세액 FROM (" & sSQL1 & " ) 전표"
         ' Rows with 매입매출 = 99 are always left out. The single ? placeholder is bound to mdate
         ' below, so the search includes vouchers dated on mdate.
@@ -75,7 +75,7 @@ Partial Public Class frm최근거래가격표
     End Function
 
     ''' <summary>
-    ''' rty holds the current row's transaction type. rug and ruh are only compared in rut: rug = 8
+    ''' rty holds the current row's transaction type. rug and ruh are only compared in F최종단가선택: rug = 8
     ''' enables the fallbacks, and ruh picks which one runs.
     ''' </summary>
     Private rty As Integer
@@ -84,7 +84,7 @@ Partial Public Class frm최근거래가격표
     ''' the configured rules. It then applies the price-grade and standard-price fallbacks and
     ''' always returns True.
     ''' </summary>
-    Private Function rut(ByVal conn As OleDbConnection, ByVal dtSource As DataTable) As Boolean
+    Private Function F최종단가선택(ByVal conn As OleDbConnection, ByVal dtSource As DataTable) As Boolean
         Dim iPriceGrade, iQty As Integer, i As Integer, bFound As Boolean, bMatch As Boolean, drv As DataRowView
         Dim dt As DataTable
         dt = dtSource

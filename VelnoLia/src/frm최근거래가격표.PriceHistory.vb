@@ -10,14 +10,14 @@ Partial Public Class frm최근거래가격표
     ''' </summary>
     Private rts As Decimal
     ''' <summary>
-    ''' Reset to False at the start of each rus call. Set to True only when the loop ends early,
+    ''' Reset to False at the start of each F최근거래내역읽기 call. Set to True only when the loop ends early,
     ''' either because a price was found or because the row limit was reached.
     ''' </summary>
     Private rtu As Boolean
 
 
     ''' <summary>
-    ''' Runs after rus and appends rows below the price history already on the sheet. For most rug
+    ''' Runs after F최근거래내역읽기 and appends rows below the price history already on the sheet. For most rug
     ''' values it writes one row holding a caption in TXT and ret_price. For rug 13 it writes one
     ''' row per location that holds stock. It always returns True.
     ''' </summary>
@@ -118,7 +118,7 @@ Partial Public Class frm최근거래가격표
             cur_row = FpS.RowCount - 1
             FpS.Cells(cur_row, rue.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517126), True, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517134)
             FpS.Cells(cur_row, rue.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517152), True, True)).Text = TXT
-            ' ret_price is whatever rus last stored, so rus must have run on this form before this
+            ' ret_price is whatever F최근거래내역읽기 last stored, so F최근거래내역읽기 must have run on this form before this
             ' row means anything.
             FpS.Cells(cur_row, rue.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517160), True, True)).Text = util.TRA(ret_price, config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517168), -1, -1)
         End If
@@ -133,7 +133,7 @@ Partial Public Class frm최근거래가격표
     ''' ret_price and rts. In listing mode it also fills the sheet. It always returns True; rtu
     ''' tells the caller whether the loop stopped early.
     ''' </summary>
-    Private Function rus(ByVal cn As OleDbConnection) As Boolean
+    Private Function F최근거래내역읽기(ByVal cn As OleDbConnection) As Boolean
 
         rtu = False
 
