@@ -21,7 +21,7 @@ Public Class C거래명세표
     ''' </summary>
     Public p팩스, p상호, p휴대폰 As String, p이메일거래처 As Integer, p문서명, p대표비고1_삭제용, p지점이동공급자 As String
     ''' <summary>
-    ''' f전표 and FpS전표 are the slip's line sheet and its lookup. Only cwe reads them, to build the
+    ''' f전표 and FpS전표 are the slip's line sheet and its lookup. Only F거래명세표작성 reads them, to build the
     ''' duplicate list.
     ''' </summary>
     Public f전표 As fp유틸, FpS전표 As SheetView
@@ -142,7 +142,7 @@ Public Class C거래명세표
                         ElseIf rows = 5 Then
                             ' rows 5 never prints directly; it builds and shows the duplicate
                             ' list.
-                            cwe() '중복거래명세표
+                            F거래명세표작성() '중복거래명세표
                         Else
                             ' The default layout prints xxLINESPRN + 1 copies; for example, 1
                             ' gives two copies. Each copy is a new frmSPACE that is disposed after
@@ -172,7 +172,7 @@ Public Class C거래명세표
     ''' writes detail rows and sums one summary entry per distinct ENu into parallel arrays, which
     ''' become the closing rows of the form shown at the end.
     ''' </summary>
-    Private Sub cwe()
+    Private Sub F거래명세표작성()
         Dim arrDATA As New ArrayList, arrSEQ As New ArrayList
         Dim rowx, ix, iSEQ, col공급자 As Integer
         Dim WIpu As Integer, ENu, BUN, JET, GYU As Integer, p품명, p규격, p단위, p총액, p총수량, p총중량, p트랜젝션0입1출2 As String
