@@ -163,7 +163,7 @@ Partial Public Class XVAT
             Exit Sub
         End If
 
-        avji = fpS.ActiveRowIndex
+        i재선택행 = fpS.ActiveRowIndex
 
         '거래처별 체크 테스트
 

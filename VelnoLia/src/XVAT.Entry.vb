@@ -276,13 +276,13 @@ Partial Public Class XVAT
             Exit Sub
         End If
 
-        aviu = util.DTOC(dt거래검색1.Value, False, 0)
-        aviv = util.DTOC(dt거래검색2.Value, False, 0)
+        s조회시작일 = util.DTOC(dt거래검색1.Value, False, 0)
+        s조회종료일 = util.DTOC(dt거래검색2.Value, False, 0)
 
         ' aviw and avix are the years of the period's start and end. One table per year is
         ' queried, so a period spanning two years reads two tables.
-        aviw = util.CTOD(util.YEAR4(aviu)).Year
-        avix = util.CTOD(util.YEAR4(aviv)).Year
+        aviw = util.CTOD(util.YEAR4(s조회시작일)).Year
+        avix = util.CTOD(util.YEAR4(s조회종료일)).Year
 
         ' sGROUP only supplies the GROUP BY list, and it varies with WORK and the collection-basis
         ' checkbox. The select list is always *.
@@ -305,10 +305,10 @@ Partial Public Class XVAT
         With FpS매출
             For i = aviw To avix
 
-                ' Rows are kept when occurdat lies between aviu and aviv inclusive, taxtype is
+                ' Rows are kept when occurdat lies between s조회시작일 and s조회종료일 inclusive, taxtype is
                 ' below 3 (3 or below under 영세), and the customer appears as either sanja or chkdrgno.
                 sSQL = "select * from xvatdt" & util.cYY(i) & _
-                         " a WHERE a.occurdat>='" & aviu & "' and a.occurdat<='" & aviv & "'" & _
+                         " a WHERE a.occurdat>='" & s조회시작일 & "' and a.occurdat<='" & s조회종료일 & "'" & _
                          " and a.taxtype" & IIf(rd영세.Checked, "<=3", "<3") & " and (a.sanja=" & avhe & " or a.chkdrgno=" & avhe & ")" & _
                          " group by " & sGROUP
 

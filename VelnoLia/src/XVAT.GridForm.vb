@@ -5,13 +5,13 @@ Partial Public Class XVAT
     ''' List of cell positions on the invoice sheet: each entry's (0) is a row and (1) a column;
     ''' fp화면구성 reads it, so it must be filled before that call.
     ''' </summary>
-    Dim avjf As New ArrayList
+    Dim 시트셀목록 As New ArrayList
 
     ''' <summary>
     ''' Combo cell type for the correction-reason cell (10,25); fp화면구성 assigns it and then sets its
     ''' items, so it must already exist when that method runs.
     ''' </summary>
-    Dim avjn As New FarPoint.Win.Spread.CellType.ComboBoxCellType
+    Dim 수정사유콤보 As New FarPoint.Win.Spread.CellType.ComboBoxCellType
 
 
     ''' <summary>
@@ -128,7 +128,7 @@ Partial Public Class XVAT
     End Sub
     ''' <summary>
     ''' Lays out the printed invoice sheet given by the parameters, not by the form's fields: the
-    ''' sheet is protected and every cell is locked by default, then only cells listed in avjf may
+    ''' sheet is protected and every cell is locked by default, then only cells listed in 시트셀목록 may
     ''' be unlocked; with명세서배열 also shades the unlocked ones.
     ''' </summary>
     Private Sub fp화면구성(ByVal fp As FarPoint.Win.Spread.FpSpread, ByVal fpS As FarPoint.Win.Spread.SheetView, Optional ByVal with명세서배열 As Boolean = False)
@@ -161,13 +161,13 @@ Partial Public Class XVAT
 
         '수정사유 콤보박스 설정
         fpS.Cells(10, 25).Locked = False
-        fpS.Cells(10, 25).CellType = avjn
-        avjn.Items = config.x전자계산서_수정사유
-        avjn.AutoSearch = FarPoint.Win.AutoSearch.SingleCharacter
+        fpS.Cells(10, 25).CellType = 수정사유콤보
+        수정사유콤보.Items = config.x전자계산서_수정사유
+        수정사유콤보.AutoSearch = FarPoint.Win.AutoSearch.SingleCharacter
         ' Not editable, so the cell only takes values from the list; typing one character jumps to
         ' a matching item, and up to ten items show at once.
-        avjn.Editable = False
-        avjn.MaxDrop = 10
+        수정사유콤보.Editable = False
+        수정사유콤보.MaxDrop = 10
         fpS.Cells(11, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
 
         Dim vVar色 As Color = Color.FromArgb(Convert.ToInt16("230", 10), Convert.ToInt16("224", 10), Convert.ToInt16("236", 10))
@@ -177,10 +177,10 @@ Partial Public Class XVAT
         ' Bless decides whether a listed cell is unlocked: in rows 2 to 5, columns 20 and up plus
         ' (2,11); in row 10, columns above 17, such as (10,25); in row 18, every column but 0; no
         ' cell in row 17; any column in any other row.
-        For i1 = 0 To avjf.Count - 1
+        For i1 = 0 To 시트셀목록.Count - 1
             Dim Bless As Boolean = False
-            Dim row As Integer = avjf(i1)(0)
-            Dim col As Integer = avjf(i1)(1)
+            Dim row As Integer = 시트셀목록(i1)(0)
+            Dim col As Integer = 시트셀목록(i1)(1)
 
             ' Every listed cell gets black text, whether or not it ends up unlocked.
             fpS.Cells(row, col).ForeColor = Color.Black

@@ -20,7 +20,7 @@ Partial Public Class XVAT
     ''' Re-entry guard: resetting SelectedIndex inside the tab-change handler raises the same event
     ''' again.
     ''' </summary>
-    Dim avjv As Boolean
+    Dim is탭변경중 As Boolean
 
     ''' <summary>
     ''' Gives the active editor a green-yellow background and sets its cursor position.
@@ -275,8 +275,8 @@ Partial Public Class XVAT
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
-        If avjv Then Return
-        avjv = True
+        If is탭변경중 Then Return
+        is탭변경중 = True
         ' A disabled second tab sends the user back to the first tab after a message, with 10000
         ' passed to util.SIGN.
         If Not TabPage2.Enabled Then
@@ -293,7 +293,7 @@ Partial Public Class XVAT
         If TabControl1.SelectedIndex = 1 Then
             tb거래처.Focus()
         End If
-        avjv = False
+        is탭변경중 = False
     End Sub
 
     Private Sub TabControl1_TabIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.TabIndexChanged

@@ -50,7 +50,7 @@ Partial Public Class XVAT
 
         Dim r As Integer
         ' Keeps the current row index so it survives the loop below.
-        avji = fpS.ActiveRowIndex
+        i재선택행 = fpS.ActiveRowIndex
 
         Dim li업체idx As Integer
         Dim bfind As Boolean = False

@@ -35,7 +35,7 @@ Partial Public Class XVAT
         For I = 0 To fpS.RowCount - 1
             If fpS.Cells(I, 0).Value = True Then
                 If Int해당건수 = 0 Then
-                    avji = I
+                    i재선택행 = I
                 End If
                 Int해당건수 = Int해당건수 + 1
 

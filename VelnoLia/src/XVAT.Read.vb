@@ -5,39 +5,39 @@ Inherits System.Windows.Forms.Form
     ''' Set True after a search finds nothing, so the next search starts again from row 0. A
     ''' successful search clears it.
     ''' </summary>
-    Private avin As Boolean
+    Private is검색실패 As Boolean
     ''' <summary>
     ''' When True and the void tab is checked, F읽기 widens the sync range. F읽기 sets it back to False
     ''' once the void tab has been read.
     ''' </summary>
     Private avio As Boolean
     ''' <summary>
-    ''' aviu and aviv are recalculated on every read from dt1 and dt2 through DTOC. They are the
+    ''' s조회시작일 and s조회종료일 are recalculated on every read from dt1 and dt2 through DTOC. They are the
     ''' lower and upper date strings.
     ''' </summary>
-    Private aviu As String
-    Private aviv As String
+    Private s조회시작일 As String
+    Private s조회종료일 As String
     ''' <summary>
     ''' Row to select again after a read. When it is -1, avjj holds a 계산서키 to look for instead, and
     ''' avjj is reset to 0 once that key is found.
     ''' </summary>
-    Private avji As Int32
+    Private i재선택행 As Int32
     Private avjj As Int32
     ''' <summary>
     ''' Distinct 12-character 등록번호 values collected by F읽기. They are passed to VatUtil.P전자계산서SYNC
     ''' here and again in A전자계산서동기화읽기.
     ''' </summary>
-    Private avjp As ArrayList
+    Private al등록번호 As ArrayList
     ''' <summary>
-    ''' Start date for the sync. It begins equal to aviu and can be moved to an earlier month bound,
-    ''' but is never later than aviu.
+    ''' Start date for the sync. It begins equal to s조회시작일 and can be moved to an earlier month bound,
+    ''' but is never later than s조회시작일.
     ''' </summary>
-    Private avjq As String
+    Private s동기화시작일 As String
     ''' <summary>
     ''' True when the sync covers the expanded range. In that case F읽기 puts no upper date limit on
     ''' the sync-source query.
     ''' </summary>
-    Private avjr As Boolean
+    Private is확장동기화 As Boolean
     Private avjs As System.Data.OleDb.OleDbDataAdapter
     Private avjt As DataTable
     Private avju As Int32
@@ -56,7 +56,7 @@ Inherits System.Windows.Forms.Form
     ''' </summary>
     Private Sub A전자계산서동기화읽기(ByVal kk As System.Data.OleDb.OleDbConnection, ByVal bb As Boolean, Optional ByVal xx As Boolean = False)
         Dim i As Integer
-        If bb Then VatUtil.P전자계산서SYNC(kk, avjq, aviv, avjp, avjr)
+        If bb Then VatUtil.P전자계산서SYNC(kk, s동기화시작일, s조회종료일, al등록번호, is확장동기화)
         Dim aa As String
         Dim ab As Integer
         aa = ""
@@ -91,15 +91,15 @@ Inherits System.Windows.Forms.Form
         avjy = False
         A초기화(New Object, New EventArgs)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        aviu = DTOC(dt1.Value, False, 0)
-        aviv = DTOC(dt2.Value, False, 0)
+        s조회시작일 = DTOC(dt1.Value, False, 0)
+        s조회종료일 = DTOC(dt2.Value, False, 0)
         Dim k As New System.Data.OleDb.OleDbConnection(ConnStr) : k.Open()
         Dim bb As Boolean = False
         Dim xxx As Integer = drVAL(cfgRead("xxx전자계산서SYNC날짜", "", ""), True)
-        avjq = aviu
+        s동기화시작일 = s조회시작일
         ' The expanded range applies when "include pending e-filing" is ticked, or when avio is
         ' set and the void tab is checked.
-        avjr = (ck전자신고예정포함.Checked = True OrElse (avio = True AndAlso rdtab무효계산서.Checked = True))
+        is확장동기화 = (ck전자신고예정포함.Checked = True OrElse (avio = True AndAlso rdtab무효계산서.Checked = True))
         Dim aa As String : Dim ab As String : Dim ac As String
         Dim da As System.Data.OleDb.OleDbDataAdapter
         Dim db As DataTable
@@ -113,7 +113,7 @@ Inherits System.Windows.Forms.Form
                     If MsgBox("(수행[yes]) 전자신고예정건까지 확장수행하시겠습니까 ?", MsgBoxStyle.YesNo, "신규계산서는 " & db.Rows(0).Item(0)) = MsgBoxResult.Yes Then bb = True
                 End If
             End If
-            If avjr OrElse bb Then
+            If is확장동기화 OrElse bb Then
                 Dim a객체시간 As String = STRZERO(x서버시계.Day, 2)
                 Dim aa이달 As String = drLEFT(DTOC4(x서버시계.AddMonths(-1), False), 7) & "01"
                 Dim aa지난달 As String = drLEFT(DTOC4(x서버시계, False), 7) & "31"
@@ -123,24 +123,24 @@ Inherits System.Windows.Forms.Form
                 If a객체시간 <= "10" Then
                     aa = "SELECT '' AS 전자전송, ' ' AS 전자신고, *" & _
                         " FROM 계산서대장" & _
-                        " WHERE 일자 BETWEEN " & aa이달 & " AND " & YEAR4(aviu) & "1231" & _
-                        " AND 일자 <= " & YEAR4(aviv) & "1231"
-                    avjq = SUBS(aa이달, 3, 10000000)
+                        " WHERE 일자 BETWEEN " & aa이달 & " AND " & YEAR4(s조회시작일) & "1231" & _
+                        " AND 일자 <= " & YEAR4(s조회종료일) & "1231"
+                    s동기화시작일 = SUBS(aa이달, 3, 10000000)
                 Else
                     aa = "SELECT '' AS 전자전송, ' ' AS 전자신고, *" & _
                         " FROM 계산서대장" & _
-                        " WHERE 일자 BETWEEN " & aa지난달 & " AND " & YEAR4(aviu) & "1231" & _
-                        " AND 일자 <= " & YEAR4(aviv) & "1231"
-                    avjq = SUBS(aa지난달, 3, 10000000)
+                        " WHERE 일자 BETWEEN " & aa지난달 & " AND " & YEAR4(s조회시작일) & "1231" & _
+                        " AND 일자 <= " & YEAR4(s조회종료일) & "1231"
+                    s동기화시작일 = SUBS(aa지난달, 3, 10000000)
                 End If
                 ' String comparison keeps the sync start no later than the user's start date.
-                If avjq > aviu Then avjq = aviu
+                If s동기화시작일 > s조회시작일 Then s동기화시작일 = s조회시작일
             Else
-                ' Normal range runs from 0101 of YEAR4(aviu) to 1231 of YEAR4(aviv).
-                aa = "SELECT '' AS 전자전송, ' ' AS 전자신고, * FROM 계산서대장 WHERE 일자 BETWEEN " & YEAR4(aviu) & "0101" & " AND " & YEAR4(aviv) & "1231"
+                ' Normal range runs from 0101 of YEAR4(s조회시작일) to 1231 of YEAR4(s조회종료일).
+                aa = "SELECT '' AS 전자전송, ' ' AS 전자신고, * FROM 계산서대장 WHERE 일자 BETWEEN " & YEAR4(s조회시작일) & "0101" & " AND " & YEAR4(s조회종료일) & "1231"
             End If
             If rdtab수정계산서.Checked Then
-                aa = aa & " AND 수정사유 <> '' AND 일자 BETWEEN " & YEAR4(aviu) & "0101" & " AND " & YEAR4(aviv) & "1231"
+                aa = aa & " AND 수정사유 <> '' AND 일자 BETWEEN " & YEAR4(s조회시작일) & "0101" & " AND " & YEAR4(s조회종료일) & "1231"
             End If
             ' Wrapping the query adds WORK as a constant column. The trailing WHERE 1=1 lets every
             ' later filter be appended as " AND ...".
@@ -194,11 +194,11 @@ Inherits System.Windows.Forms.Form
             End If
         End If
         If sqlPOS = "" Then
-            If avjr = True Then
-                ac = "SELECT * FROM (SELECT A.*, " & WORK & " AS WORK FROM 계산서대장 AS A WHERE 일자>" & YEAR4(avjq) & ") AS B"
+            If is확장동기화 = True Then
+                ac = "SELECT * FROM (SELECT A.*, " & WORK & " AS WORK FROM 계산서대장 AS A WHERE 일자>" & YEAR4(s동기화시작일) & ") AS B"
             Else
-                ac = "SELECT * FROM (SELECT A.*, " & WORK & " AS WORK FROM 계산서대장 AS A WHERE 일자>=" & YEAR4(avjq) & "0101" & _
-                   " AND 일자<=" & YEAR4(aviv) & "1231" & ") AS B"
+                ac = "SELECT * FROM (SELECT A.*, " & WORK & " AS WORK FROM 계산서대장 AS A WHERE 일자>=" & YEAR4(s동기화시작일) & "0101" & _
+                   " AND 일자<=" & YEAR4(s조회종료일) & "1231" & ") AS B"
             End If
         Else
             ac = "SELECT * FROM (SELECT A.*, " & WORK & sqlPOS
@@ -218,17 +218,17 @@ Inherits System.Windows.Forms.Form
         Dim ad As Integer
         Dim ae As DataRow
         Dim af As Integer
-        avjp = New ArrayList
+        al등록번호 = New ArrayList
         For ad = 0 To db.Rows.Count - 1
             ae = db.Rows(ad)
             ' Spaces are removed and the first 12 characters kept. A value is added only if it is
             ' 12 non-blank characters and not already in the list.
             ak = drLEFT(STRT(NullToStr(ae("등록번호")), " ", ""), 12)
-            If ak.Trim.Length = 12 AndAlso avjp.IndexOf(ak) = -1 Then avjp.Add(ak)
+            If ak.Trim.Length = 12 AndAlso al등록번호.IndexOf(ak) = -1 Then al등록번호.Add(ak)
             ae = Nothing
         Next
         ' The sync runs before ab is filled, so the rows shown reflect the updated status.
-        VatUtil.P전자계산서SYNC(k, avjq, aviv, avjp, avjr)
+        VatUtil.P전자계산서SYNC(k, s동기화시작일, s조회종료일, al등록번호, is확장동기화)
         da = New System.Data.OleDb.OleDbDataAdapter(ab, k) : db = New DataTable : da.Fill(db)
         k.Close()
         Dim ag As Boolean = False
@@ -288,16 +288,16 @@ Inherits System.Windows.Forms.Form
             A빠른수정(New Object, New EventArgs)
         End If
         If fpS.RowCount > 0 Then
-            ' With avji at -1, the row whose 계산서키 equals avjj is selected. Otherwise avji is
+            ' With i재선택행 at -1, the row whose 계산서키 equals avjj is selected. Otherwise i재선택행 is
             ' reused if it is still in range, and row 0 is used if not.
-            If avji = -1 And avjj > 0 Then
+            If i재선택행 = -1 And avjj > 0 Then
                 For ad = 0 To fpS.RowCount - 1
                     If avjj = fpS.Cells(ad, f.pos("계산서키", True, True)).Value Then
-                        fpS.SetActiveCell(ad, 0) : fpS.AddSelection(ad, 0, 1, 1) : fp.ShowRow(0, ad, FarPoint.Win.Spread.VerticalPosition.Center) : avji = ad : avjj = 0 : Exit For
+                        fpS.SetActiveCell(ad, 0) : fpS.AddSelection(ad, 0, 1, 1) : fp.ShowRow(0, ad, FarPoint.Win.Spread.VerticalPosition.Center) : i재선택행 = ad : avjj = 0 : Exit For
                     End If
                 Next
-            ElseIf avji < fpS.RowCount Then
-                fpS.SetActiveCell(avji, 0) : fpS.AddSelection(avji, 0, 1, 1) : fp.ShowRow(0, avji, FarPoint.Win.Spread.VerticalPosition.Center)
+            ElseIf i재선택행 < fpS.RowCount Then
+                fpS.SetActiveCell(i재선택행, 0) : fpS.AddSelection(i재선택행, 0, 1, 1) : fp.ShowRow(0, i재선택행, FarPoint.Win.Spread.VerticalPosition.Center)
             Else
                 fpS.SetActiveCell(0, 0) : fpS.AddSelection(0, 0, 1, 1) : fp.ShowRow(0, 0, FarPoint.Win.Spread.VerticalPosition.Center)
             End If
@@ -315,7 +315,7 @@ Inherits System.Windows.Forms.Form
         iStartRow = -1
         iStartCol = -1
         iCol = fpS.ActiveRow.Index + 1
-        If avin = True Or iCol > (fpS.RowCount - 1) Then iCol = 0
+        If is검색실패 = True Or iCol > (fpS.RowCount - 1) Then iCol = 0
         strName = cb정렬.Text
         ab = tb검색.Text
         ' Index 2 searches on tb검색 padded by ASPACE to 5, followed by tb검색2.
@@ -337,9 +337,9 @@ Inherits System.Windows.Forms.Form
                 .RemoveSelection(0, 0, fpS.RowCount, fpS.ColumnCount)
                 .SetActiveCell(iStartRow, 0) : .AddSelection(iStartRow, 0, 1, 1)
             End With
-            fp.ShowRow(0, iStartRow, FarPoint.Win.Spread.VerticalPosition.Center) : avin = False
+            fp.ShowRow(0, iStartRow, FarPoint.Win.Spread.VerticalPosition.Center) : is검색실패 = False
         Else
-            SIGN("입력된 필드명을 찾을 수 없습니다", 2, "", True, False, True) : avin = True
+            SIGN("입력된 필드명을 찾을 수 없습니다", 2, "", True, False, True) : is검색실패 = True
         End If
         CType(fp, System.Windows.Forms.Control).Focus()
     End Sub

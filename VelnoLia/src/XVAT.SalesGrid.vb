@@ -201,7 +201,7 @@ Partial Public Class XVAT
             BB.mCust = iCUST
             BB.mCustName = Me.tb거래처.Text
             BB.oVATedited = AA
-            BB.al입력위치 = avjf
+            BB.al입력위치 = 시트셀목록
 
             ' Both sheets receive the same sequence of preparation calls, which differ only in
             ' avkh's last argument: False for the first sheet, True for the second.
@@ -322,8 +322,8 @@ Partial Public Class XVAT
     End Sub
 
     Private Sub tb검색_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb검색.TextChanged, tb검색2.TextChanged
-        ' Both search boxes only set the avin flag; no search runs here.
-        avin = True
+        ' Both search boxes only set the is검색실패 flag; no search runs here.
+        is검색실패 = True
     End Sub
 
     ''' <summary>

@@ -21,7 +21,7 @@ Partial Public Class XVAT
         ' existing record key from this same row.
         Dim ar현재행 As Integer = fpS.ActiveRowIndex
 
-        avji = ar현재행
+        i재선택행 = ar현재행
 
         ' The issuer number is passed through util.STRT with "-" and "" before its length is
         ' tested. The business number and trade name are only trimmed.
@@ -401,17 +401,17 @@ Partial Public Class XVAT
 
         ' A failed execute shows the exception text and the method carries on to the steps below.
         Try
-            avlk = CMD.ExecuteNonQuery()
+            i저장건수 = CMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
 
         ' SELECT @@IDENTITY is read on the same open connection right after the insert, so it
-        ' returns the identity that insert produced. avji becomes -1, and the new value goes to
+        ' returns the identity that insert produced. i재선택행 becomes -1, and the new value goes to
         ' both avjj and the return value.
         If avis = "5" Or avis = "6" Then
             CMD.CommandText = "SELECT @@IDENTITY"
-            avji = -1   ' 새로운 대금전송번호 발생
+            i재선택행 = -1   ' 새로운 대금전송번호 발생
             avjj = CInt(CMD.ExecuteScalar)
             jjk = avjj
         End If

@@ -19,7 +19,7 @@ Partial Public Class XVAT
     ''' </summary>
     Private avis As String
     ''' <summary>
-    ''' aviy through avje are the item-row columns (rows 13 to 16) that avki copies into avjf: item,
+    ''' aviy through avje are the item-row columns (rows 13 to 16) that avki copies into 시트셀목록: item,
     ''' spec, quantity, unit price, supply, VAT and remark, where F수정시트채우기 writes them.
     ''' </summary>
     Private aviy As Integer = 2
@@ -39,58 +39,58 @@ Partial Public Class XVAT
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21072) Then
             Return
         End If
-        avjf.Add(New Integer(1) {0, 26})
-        avjf.Add(New Integer(1) {0, 29})
-        avjf.Add(New Integer(1) {1, 26})
-        avjf.Add(New Integer(1) {2, 11})
-        avjf.Add(New Integer(1) {2, 20})
-        avjf.Add(New Integer(1) {2, 27})
-        avjf.Add(New Integer(1) {3, 20})
-        avjf.Add(New Integer(1) {3, 27})
-        avjf.Add(New Integer(1) {4, 20})
-        avjf.Add(New Integer(1) {5, 20})
-        avjf.Add(New Integer(1) {5, 27})
-        avjf.Add(New Integer(1) {6, 20})
-        avjf.Add(New Integer(1) {6, 27})
-        avjf.Add(New Integer(1) {7, 20})
-        avjf.Add(New Integer(1) {8, 20})
-        avjf.Add(New Integer(1) {2, 4})
-        avjf.Add(New Integer(1) {2, 11})
-        avjf.Add(New Integer(1) {3, 4})
-        avjf.Add(New Integer(1) {3, 11})
-        avjf.Add(New Integer(1) {4, 4})
-        avjf.Add(New Integer(1) {5, 4})
-        avjf.Add(New Integer(1) {5, 11})
-        avjf.Add(New Integer(1) {6, 4})
-        avjf.Add(New Integer(1) {6, 11})
-        avjf.Add(New Integer(1) {7, 4})
-        avjf.Add(New Integer(1) {8, 4})
-        avjf.Add(New Integer(1) {10, 0})
-        avjf.Add(New Integer(1) {10, 4})
-        avjf.Add(New Integer(1) {10, 17})
-        avjf.Add(New Integer(1) {10, 25})
-        avjf.Add(New Integer(1) {11, 4})
+        시트셀목록.Add(New Integer(1) {0, 26})
+        시트셀목록.Add(New Integer(1) {0, 29})
+        시트셀목록.Add(New Integer(1) {1, 26})
+        시트셀목록.Add(New Integer(1) {2, 11})
+        시트셀목록.Add(New Integer(1) {2, 20})
+        시트셀목록.Add(New Integer(1) {2, 27})
+        시트셀목록.Add(New Integer(1) {3, 20})
+        시트셀목록.Add(New Integer(1) {3, 27})
+        시트셀목록.Add(New Integer(1) {4, 20})
+        시트셀목록.Add(New Integer(1) {5, 20})
+        시트셀목록.Add(New Integer(1) {5, 27})
+        시트셀목록.Add(New Integer(1) {6, 20})
+        시트셀목록.Add(New Integer(1) {6, 27})
+        시트셀목록.Add(New Integer(1) {7, 20})
+        시트셀목록.Add(New Integer(1) {8, 20})
+        시트셀목록.Add(New Integer(1) {2, 4})
+        시트셀목록.Add(New Integer(1) {2, 11})
+        시트셀목록.Add(New Integer(1) {3, 4})
+        시트셀목록.Add(New Integer(1) {3, 11})
+        시트셀목록.Add(New Integer(1) {4, 4})
+        시트셀목록.Add(New Integer(1) {5, 4})
+        시트셀목록.Add(New Integer(1) {5, 11})
+        시트셀목록.Add(New Integer(1) {6, 4})
+        시트셀목록.Add(New Integer(1) {6, 11})
+        시트셀목록.Add(New Integer(1) {7, 4})
+        시트셀목록.Add(New Integer(1) {8, 4})
+        시트셀목록.Add(New Integer(1) {10, 0})
+        시트셀목록.Add(New Integer(1) {10, 4})
+        시트셀목록.Add(New Integer(1) {10, 17})
+        시트셀목록.Add(New Integer(1) {10, 25})
+        시트셀목록.Add(New Integer(1) {11, 4})
         ' Runs for idx 0 to 3, covering rows 13 to 16 with nine cells each (36 entries). The first
         ' two columns are fixed; the rest come from the column fields.
         Dim idx As Integer = 0
         Do
-            avjf.Add(New Integer(1) {13 + idx, 0})
-            avjf.Add(New Integer(1) {13 + idx, 1})
-            avjf.Add(New Integer(1) {13 + idx, Me.aviy})
-            avjf.Add(New Integer(1) {13 + idx, Me.aviz})
-            avjf.Add(New Integer(1) {13 + idx, Me.avja})
-            avjf.Add(New Integer(1) {13 + idx, Me.avjb})
-            avjf.Add(New Integer(1) {13 + idx, Me.avjc})
-            avjf.Add(New Integer(1) {13 + idx, Me.avjd})
-            avjf.Add(New Integer(1) {13 + idx, Me.avje})
+            시트셀목록.Add(New Integer(1) {13 + idx, 0})
+            시트셀목록.Add(New Integer(1) {13 + idx, 1})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.aviy})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.aviz})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.avja})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.avjb})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.avjc})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.avjd})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.avje})
             idx = idx + 1
         Loop While idx <= 3
         ' A single cell at row 17, column 29, between the item rows and the row-18 cells.
-        avjf.Add(New Integer(1) {17, 29})
+        시트셀목록.Add(New Integer(1) {17, 29})
         idx = 0
         ' Runs for idx 0 to 4, so row 18 gets columns 0, 5, 10, 15 and 20.
         Do
-            avjf.Add(New Integer(1) {18, 5 * idx})
+            시트셀목록.Add(New Integer(1) {18, 5 * idx})
             idx = idx + 1
         Loop While idx <= 4
     End Sub
@@ -233,7 +233,7 @@ Partial Public Class XVAT
     End Sub
 
     ''' <summary>
-    ''' Blanks every cell listed in avjf, so it clears nothing unless avki has filled the list. It
+    ''' Blanks every cell listed in 시트셀목록, so it clears nothing unless avki has filled the list. It
     ''' then resets avhe, avhf and the customer code label and text box.
     ''' </summary>
     Private Sub F시트지우기(ByVal sheet As SheetView)
@@ -242,12 +242,12 @@ Partial Public Class XVAT
         End If
         Dim first As Integer = 0
         Dim idx As Integer
-        Dim last As Integer = avjf.Count - 1
+        Dim last As Integer = 시트셀목록.Count - 1
         ' With an empty list, last is -1 and the loop body never runs. Each entry is read through
         ' late-bound indexing of the stored Integer array.
         For idx = first To last
-            Dim rowIdx As Integer = CInt(avjf(idx)(0))
-            Dim colIdx As Integer = CInt(avjf(idx)(1))
+            Dim rowIdx As Integer = CInt(시트셀목록(idx)(0))
+            Dim colIdx As Integer = CInt(시트셀목록(idx)(1))
             sheet.Cells(rowIdx, colIdx).Text = ""
         Next
         Me.avhe = 0

@@ -15,7 +15,7 @@ Partial Public Class XVAT
     ''' <summary>
     ''' Rows the last save's statement (F계산서저장) stored.
     ''' </summary>
-    Private avlk As Integer
+    Private i저장건수 As Integer
 
     ''' <summary>
     ''' Opens cn (isOpen True) or closes it (False) when it is not already in that state.
@@ -47,8 +47,8 @@ Partial Public Class XVAT
     ''' stored: 0 when one of its checks stopped it or its statement failed.
     ''' </summary>
     Private Function mu전자계산서인증관련저장() As Integer
-        avlk = 0 : F계산서저장()
-        Return avlk
+        i저장건수 = 0 : F계산서저장()
+        Return i저장건수
     End Function
 
     ''' <summary>
