@@ -2,10 +2,10 @@ Partial Public Class XORDER
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' autu is set to True after a search finds nothing, so the next search restarts from row 0.
+    ''' is검색실패 is set to True after a search finds nothing, so the next search restarts from row 0.
     ''' autv must be True before a change of sort choice re-sorts the grid.
     ''' </summary>
-    Private autu As Boolean
+    Private is검색실패 As Boolean
 
     ''' <summary>
     ''' Copies one data row into row nRow of fpS, looking up each column by its header through auua,
@@ -98,7 +98,7 @@ Partial Public Class XORDER
         ' example, with 10 rows and row 9 active, nCount becomes 10, which is greater than 9, so
         ' it resets to 0.
         nCount = fpS.ActiveRow.Index + 1
-        If autu Or nCount > fpS.RowCount - 1 Then nCount = 0
+        If is검색실패 Or nCount > fpS.RowCount - 1 Then nCount = 0
         collabel = cb정렬.Items(cb정렬.SelectedIndex)
 
 
@@ -143,10 +143,10 @@ Partial Public Class XORDER
             fpS.SetActiveCell(Find행, Find열)
             fpS.AddSelection(Find행, Find열, 1, 1)
             fp.ShowRow(0, Find행, FarPoint.Win.Spread.VerticalPosition.Center)
-            autu = False
+            is검색실패 = False
         Else
             SIGN("검색결과가 없습니다", 2, "검색확인")
-            autu = True
+            is검색실패 = True
         End If
         If ck건별조회.Checked Then
             FpGTIT.Focus()
