@@ -25,29 +25,29 @@ Partial Public Class XBROW   ' Form
 
         Dim ii As Integer
 
-        ' Code, name and atfl come from the highlighted row, so the copy source is the partner
+        ' Code, name and i통장건수 come from the highlighted row, so the copy source is the partner
         ' currently selected in the grid.
         i = lstitem.ActiveRowIndex
         If lstitem.RowCount > 0 Then
             Now항목코드 = CInt(lstitem.Cells(i, posCODE).Value)
             Now항목명 = CStr(lstitem.Cells(i, posNAME).Value)
-            atfl = F두자리숫자(lstitem.Cells(i, f.pos(en4대문자_지점.a지점, True, True)).Text)
+            i통장건수 = F두자리숫자(lstitem.Cells(i, f.pos(en4대문자_지점.a지점, True, True)).Text)
 
         Else
             ' With an empty grid there is no source row, so no copy is attempted and a plain new
             ' partner is added.
-            atfl = 0
+            i통장건수 = 0
         End If
 
-        If atfl > 0 Then
-            ' The title pads atfl to two digits (3 becomes "03") and then appends entry (2) of
+        If i통장건수 > 0 Then
+            ' The title pads i통장건수 to two digits (3 becomes "03") and then appends entry (2) of
             ' that al멀티커넥션 item.
-            If MsgBox(Now항목명 + en4대문자_지점.바로, MsgBoxStyle.YesNo, STRZERO(atfl, 2) + "" & al멀티커넥션(atfl)(2)) = MsgBoxResult.Yes Then
+            If MsgBox(Now항목명 + en4대문자_지점.바로, MsgBoxStyle.YesNo, STRZERO(i통장건수, 2) + "" & al멀티커넥션(i통장건수)(2)) = MsgBoxResult.Yes Then
                 ' A failed password check against entry (3), or a failed demo capacity check,
                 ' returns False before any record is created.
-                If Not ChkPass(en2소문자_암호.삭제, 4, al멀티커넥션(atfl)(3)) _
+                If Not ChkPass(en2소문자_암호.삭제, 4, al멀티커넥션(i통장건수)(3)) _
                   OrElse Not is데모용량범위내(en4대문자_지점.데모유지, "") Then
-                    SIGN("" + STRZERO(atfl, 2) + "지점은 등록된 자료가 삭제 되어있습니다.자료는 다른곳으로 복구후 삭제시키셔야 합니다.자세한 설명을 원하시면 프로그램 개발자에게 연락하십시요" & al멀티커넥션(atfl)(2), 2, "", True, False, True)
+                    SIGN("" + STRZERO(i통장건수, 2) + "지점은 등록된 자료가 삭제 되어있습니다.자료는 다른곳으로 복구후 삭제시키셔야 합니다.자세한 설명을 원하시면 프로그램 개발자에게 연락하십시요" & al멀티커넥션(i통장건수)(2), 2, "", True, False, True)
                     Return False
                 End If
 
@@ -56,7 +56,7 @@ Partial Public Class XBROW   ' Form
 
                     ' Entry (1) is the other branch's connection string, and the source partner
                     ' row is read into dataT2 by its code.
-                    cns = New OleDbConnection(al멀티커넥션(atfl)(1))
+                    cns = New OleDbConnection(al멀티커넥션(i통장건수)(1))
                     dapt1 = New OleDbDataAdapter(en4대문자_자료전송.SELECT거래처 + CStr(Now항목코드), cns)
                     dataT2 = New DataTable
                     dapt1.Fill(dataT2)
@@ -90,7 +90,7 @@ Partial Public Class XBROW   ' Form
         Now신규항목코드 = Now항목코드
 
         If Now항목코드 > 0 Then
-            If atfl > 0 Then
+            If i통장건수 > 0 Then
                 Try
                     ' The new row is reopened in the local database, and the command builder
                     ' supplies the update command that Update uses.
@@ -121,16 +121,16 @@ Partial Public Class XBROW   ' Form
             End If
 
 
-            ' Tabs 2 to 4 open dialogs that also receive atfl, and tab 3 receives atgr as well;
+            ' Tabs 2 to 4 open dialogs that also receive i통장건수, and tab 3 receives atgr as well;
             ' the other tabs open the partner screen.
             If tabControl.SelectedIndex = 1 Then
                 dao = MainUt.F거래처화면("", Now항목코드, 0, 1)
             ElseIf tabControl.SelectedIndex = 2 Then
-                dao = New GuraeGet통장("", Now항목코드, atfl)
+                dao = New GuraeGet통장("", Now항목코드, i통장건수)
             ElseIf tabControl.SelectedIndex = 3 Then
-                dao = New GuraeGet카드("", Now항목코드, atfl, atgr)
+                dao = New GuraeGet카드("", Now항목코드, i통장건수, atgr)
             ElseIf tabControl.SelectedIndex = 4 Then
-                dao = New GuraeGet회계("", Now항목코드, atfl)
+                dao = New GuraeGet회계("", Now항목코드, i통장건수)
             Else
                 dao = MainUt.F거래처화면("", Now항목코드, 0, 0)
             End If

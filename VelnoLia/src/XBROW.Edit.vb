@@ -10,7 +10,7 @@ Partial Public Class XBROW
     ''' Holds F두자리숫자's result for the selected row's "통장건수" cell. A value above zero blocks edit
     ''' and delete, and the value is passed on to the bank, card and accounting dialogs.
     ''' </summary>
-    Private atfl As Integer
+    Private i통장건수 As Integer
     ''' <summary>
     ''' While atga is True, the view, edit and delete handlers return without doing anything.
     ''' </summary>
@@ -240,11 +240,11 @@ Partial Public Class XBROW
 
         ' f.pos finds the "통장건수" column by its label, and F두자리숫자 converts that cell's text. A
         ' positive result means linked transactions exist, so the edit is refused.
-        atfl = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
+        i통장건수 = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
 
 
 
-        If atfl > 0 Then
+        If i통장건수 > 0 Then
             SIGN("관련거래를 모두 삭제후 수정하십시요", 2, "수정불가", True, False, True)
             Return
         End If
@@ -261,17 +261,17 @@ Partial Public Class XBROW
             Case "거래처"
                 ' For clients, the active tab picks the editor. Tab 1 opens F거래처화면 with last
                 ' argument 1, tabs 2 to 4 open the bank, card and accounting editors with
-                ' atfl, and any other tab opens F거래처화면 with 0.
+                ' i통장건수, and any other tab opens F거래처화면 with 0.
                 If tabControl.SelectedIndex = 1 Then
                     Dialog = F거래처화면("수정", Now항목코드, 0, 1)
                 ElseIf tabControl.SelectedIndex = 2 Then
-                    Dialog = New GuraeGet통장("수정", Now항목코드, atfl)
+                    Dialog = New GuraeGet통장("수정", Now항목코드, i통장건수)
 
                 ElseIf tabControl.SelectedIndex = 3 Then
-                    Dialog = New GuraeGet카드("수정", Now항목코드, atfl, atgr)
+                    Dialog = New GuraeGet카드("수정", Now항목코드, i통장건수, atgr)
 
                 ElseIf tabControl.SelectedIndex = 4 Then
-                    Dialog = New GuraeGet회계("수정", Now항목코드, atfl)
+                    Dialog = New GuraeGet회계("수정", Now항목코드, i통장건수)
                 Else
                     Dialog = F거래처화면("수정", Now항목코드, 0, 0)
 
@@ -351,7 +351,7 @@ Partial Public Class XBROW
 
         Now항목코드 = lstitem.Cells(i, posCODE).Value
 
-        atfl = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
+        i통장건수 = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
 
 
         ' A code of 0 means no real entry is selected, so nothing opens.
@@ -368,14 +368,14 @@ Partial Public Class XBROW
             Case "거래처"
                 ' The client viewer is built first and is replaced when tab 2, 3 or 4 is
                 ' active. Tabs 0 and 1 keep it.
-                Dialog2 = F거래처화면("조회", Now항목코드, atfl, 0)
+                Dialog2 = F거래처화면("조회", Now항목코드, i통장건수, 0)
                 If tabControl.SelectedIndex = 2 Then
-                    Dialog2 = New GuraeGet통장("조회", Now항목코드, atfl)
+                    Dialog2 = New GuraeGet통장("조회", Now항목코드, i통장건수)
                 ElseIf tabControl.SelectedIndex = 3 Then
-                    Dialog2 = New GuraeGet카드("조회", Now항목코드, atfl, "")
+                    Dialog2 = New GuraeGet카드("조회", Now항목코드, i통장건수, "")
 
                 ElseIf tabControl.SelectedIndex = 4 Then
-                    Dialog2 = New GuraeGet회계("조회", Now항목코드, atfl)
+                    Dialog2 = New GuraeGet회계("조회", Now항목코드, i통장건수)
                 End If
 
             Case "사원"
@@ -419,13 +419,13 @@ Partial Public Class XBROW
         Now항목명 = lstitem.Cells(i, posNAME).Value
 
 
-        atfl = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
+        i통장건수 = F두자리숫자(lstitem.Cells(i, f.pos("통장건수", True, True)).Text)
 
 
         If Now항목코드 = 0 Then MsgBox("항목이 없습니다") : Exit Sub
 
 
-        If atfl > 0 Then
+        If i통장건수 > 0 Then
             SIGN("관련거래를 모두 삭제후 수정하십시요", 2, "수정불가", True, False, True)
             Exit Sub
         End If

@@ -175,14 +175,14 @@ Partial Public Class XBROW
         Dim frm As GuraeGet3
         Dim 행 As Integer = lstitem.ActiveRowIndex
         Now항목코드 = CInt(lstitem.Cells(행, posCODE).Value)
-        atfl = F두자리숫자(lstitem.Cells(행, f.pos("", True, True)).Text)
-        ' The yearly view needs a nonzero code and an atfl value that is not positive; otherwise
+        i통장건수 = F두자리숫자(lstitem.Cells(행, f.pos("", True, True)).Text)
+        ' The yearly view needs a nonzero code and an i통장건수 value that is not positive; otherwise
         ' it warns and opens nothing.
         If Now항목코드 = 0 Then
             util.SIGN("", 2D, "", True, False, True)
             Exit Sub
         End If
-        If atfl > 0 Then
+        If i통장건수 > 0 Then
             util.SIGN("", 2D, "", True, False, True)
             Exit Sub
         End If
@@ -219,12 +219,12 @@ Partial Public Class XBROW
         End If
         Now항목코드 = CInt(lstitem.Cells(행, posCODE).Value)
         Now항목명 = CStr(lstitem.Cells(행, posNAME).Value)
-        atfl = F두자리숫자(lstitem.Cells(행, f.pos("", True, True)).Text)
+        i통장건수 = F두자리숫자(lstitem.Cells(행, f.pos("", True, True)).Text)
         If Now항목코드 = 0 Then
             MsgBox("", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
-        If atfl > 0 Then
+        If i통장건수 > 0 Then
             util.SIGN("", 2D, "", True, False, True)
             Exit Sub
         End If
@@ -278,8 +278,8 @@ Partial Public Class XBROW
     End Sub
 
     Private Sub ctm거래명세표입력_Click(sender As Object, e As EventArgs) Handles ctm거래명세표입력.Click
-        ' atfl and Now항목코드 are whatever the last yearly-view, restore or copy handler left behind.
-        If atfl > 0 Then
+        ' i통장건수 and Now항목코드 are whatever the last yearly-view, restore or copy handler left behind.
+        If i통장건수 > 0 Then
             util.SIGN("", 2D, "", True, False, True)
             Exit Sub
         End If

@@ -186,16 +186,16 @@ Partial Public Class XBROW
         '------------
         '최근검색어
         '------------
-        atgn.Add(ctm최근검색1)
-        atgn.Add(ctm최근검색2)
-        atgn.Add(ctm최근검색3)
-        atgn.Add(ctm최근검색4)
-        atgn.Add(ctm최근검색5)
-        atgn.Add(ctm최근검색6)
-        atgn.Add(ctm최근검색7)
-        atgn.Add(ctm최근검색8)
-        atgn.Add(ctm최근검색9)
-        atgn.Add(ctm최근검색10)
+        최근검색메뉴.Add(ctm최근검색1)
+        최근검색메뉴.Add(ctm최근검색2)
+        최근검색메뉴.Add(ctm최근검색3)
+        최근검색메뉴.Add(ctm최근검색4)
+        최근검색메뉴.Add(ctm최근검색5)
+        최근검색메뉴.Add(ctm최근검색6)
+        최근검색메뉴.Add(ctm최근검색7)
+        최근검색메뉴.Add(ctm최근검색8)
+        최근검색메뉴.Add(ctm최근검색9)
+        최근검색메뉴.Add(ctm최근검색10)
 
         ' Each ChkPass call takes a permission name and a number; an item is enabled or shown only
         ' when the check passes.
@@ -402,9 +402,9 @@ Partial Public Class XBROW
         ' Locks every cell of the first sheet, so the list cannot be edited in place.
         FpItem.Sheets(0).DefaultStyle.Locked = True     '전체컬럼잠금기능설정
 
-        ' atfy is set only after loading finishes. F폰트조정 clears it while running and then restores
+        ' is행높이조정 is set only after loading finishes. F폰트조정 clears it while running and then restores
         ' the earlier value.
-        atfy = True
+        is행높이조정 = True
 
         FpItem.Focus()
 
@@ -450,8 +450,8 @@ Partial Public Class XBROW
     Private Sub F폰트조정()
         Dim aaa As Int32
         Dim 폰트, 행높이 As Int32
-        Dim fg As Boolean = atfy
-        atfy = False
+        Dim fg As Boolean = is행높이조정
+        is행높이조정 = False
 
         atfn = util.cfgRead(atfp, atfo, "")
 
@@ -506,7 +506,7 @@ Partial Public Class XBROW
 
         ' When no vstk entry exists yet, F시트조정 runs now to write one from the sheet just set up.
         If atfq.Trim = "" Then F시트조정()
-        atfy = fg
+        is행높이조정 = fg
     End Sub
 
     ''' <summary>

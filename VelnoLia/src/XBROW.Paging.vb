@@ -13,7 +13,7 @@ Partial Public Class XBROW
     ''' Guard for the row-height handler: while it is False the handler exits, and the handler
     ''' clears it so the resizes it makes itself do not re-enter.
     ''' </summary>
-    Private atfy As Boolean
+    Private is행높이조정 As Boolean
 
     'DISPLAY
     '--------------------------------------------------------------------------------
@@ -38,13 +38,13 @@ Partial Public Class XBROW
     ''' <summary>
     ''' Holds the ten recent-search menu items, addressed by index 0 to 9.
     ''' </summary>
-    Dim atgn As New System.Collections.ArrayList
+    Dim 최근검색메뉴 As New System.Collections.ArrayList
     Dim atgq As Object
     Private atgu As Double
     ''' <summary>
     ''' Set to True when the page box is clicked.
     ''' </summary>
-    Private atgx As Boolean
+    Private is페이지클릭 As Boolean
 
     ''' <summary>
     ''' Reads saved colours only when p컬러자료 is empty; otherwise the split works on p컬러자료 itself,
@@ -102,14 +102,14 @@ Partial Public Class XBROW
     '--------------------------------------------------------------------------------
 
     Private Sub FpItem_RowHeightChanged(ByVal por As Object, ByVal e As RowHeightChangedEventArgs) Handles FpItem.RowHeightChanged
-        If atfy = False Then Exit Sub
-        atfy = False
+        If is행높이조정 = False Then Exit Sub
+        is행높이조정 = False
         ' Uses the first changed row's new height for every row and for the default row height, so
         ' all rows stay the same height.
         Dim row As Integer = e.RowList(0).row
         lstitem.Rows(0, lstitem.RowCount - 1).Height = lstitem.Rows(row).Height
         DirectCast(lstitem.Rows.Default, FarPoint.Win.Spread.Row).Height = lstitem.Rows(row).Height
-        atfy = True
+        is행높이조정 = True
         F시트조정()
     End Sub
 
@@ -214,7 +214,7 @@ Partial Public Class XBROW
         Dim s검색자료() As String = drSPLIT(cfgRead(WORK & "_검색자료", "", ""), Chr(30), 10, 1000)
         Dim row As Integer
         For row = 0 To 9
-            atgn.Item(row).Text = s검색자료(row)
+            최근검색메뉴.Item(row).Text = s검색자료(row)
         Next
     End Sub
 
@@ -228,7 +228,7 @@ Partial Public Class XBROW
         ' Shifts the entries down one place and drops the tenth. For example, with A to J stored,
         ' adding K gives K, A to I.
         For row = 9 To 1 Step -1
-            atgn.Item(row).Text = atgn.Item(row - 1).Text
+            최근검색메뉴.Item(row).Text = 최근검색메뉴.Item(row - 1).Text
         Next
         ctm최근검색1.Text = t검색명
 
@@ -236,7 +236,7 @@ Partial Public Class XBROW
         For row = 0 To 9
             ' Every entry, the last one included, is followed by Chr(30) when the list is saved
             ' under WORK & "_검색자료".
-            s저장 &= atgn.Item(row).Text & Chr(30)
+            s저장 &= 최근검색메뉴.Item(row).Text & Chr(30)
         Next row
         cfg(WORK & "_검색자료", s저장)
 
@@ -355,7 +355,7 @@ Partial Public Class XBROW
     Private Sub tbCurrentPageNum_Click(ByVal por As Object, ByVal e As System.EventArgs) Handles tbCurrentPageNum.Click
         ' Selecting the whole text lets a new page number replace the old one on typing.
         tbCurrentPageNum.SelectAll()
-        atgx = True
+        is페이지클릭 = True
     End Sub
 
     Private Sub btnNext_MouseHover(ByVal por As Object, ByVal e As System.EventArgs) Handles btnNext.MouseHover
