@@ -22,7 +22,7 @@ Partial Public Class XCARD
     ''' Set when the last search found nothing, so the next search restarts from row 0 instead of
     ''' below the active row.
     ''' </summary>
-    Dim atpb As Boolean
+    Dim is검색실패 As Boolean
     ''' <summary>
     ''' While False, changing the sort combo does nothing.
     ''' </summary>
@@ -213,7 +213,7 @@ Partial Public Class XCARD
         ' The search starts one row below the active row. For example, with 10 rows and row 9
         ' active, move becomes 10, which is past the last row, so it wraps to 0.
         Dim move As Integer = fpS.ActiveRow.Index + 1
-        If atpb = True Or move > fpS.RowCount - 1 Then move = 0
+        If is검색실패 = True Or move > fpS.RowCount - 1 Then move = 0
         ' The combo item text is also the column key passed to pos, so each item must name a grid
         ' column.
         sKey = cb정렬.Items(cb정렬.SelectedIndex)
@@ -242,12 +242,12 @@ Partial Public Class XCARD
             fpS.SetActiveCell(iX, iY)
             fpS.AddSelection(iX, iY, 1, 1)
             fp.ShowRow(0, iX, VerticalPosition.Center)
-            atpb = False
+            is검색실패 = False
         Else
             ' On failure, the message uses the combo's text, and the flag makes the next attempt
             ' wrap to the top.
             SIGN("원하시는 " & cb정렬.Text & "를(을) 찾을 수 없습니다.", 2, "", True, False, True)
-            atpb = True
+            is검색실패 = True
         End If
         fp.Focus()
     End Sub
