@@ -9,10 +9,10 @@ Partial Public Class WS_ITEM
     Private asop, asoq As Boolean
     Private asou As Integer
     ''' <summary>
-    ''' asov and asow are read as parallel lists by index, item codes in asov and quantities in
-    ''' asow.
+    ''' al선택품목코드 and al선택품목수량 are read as parallel lists by index, item codes in al선택품목코드 and quantities in
+    ''' al선택품목수량.
     ''' </summary>
-    Private asov, asow As ArrayList
+    Private al선택품목코드, al선택품목수량 As ArrayList
 
 #End Region
 
@@ -226,7 +226,7 @@ Partial Public Class WS_ITEM
 
         Dim j As Integer = 0
         ' Nothing to return: a placeholder row is stored and the form closes with Cancel.
-        If asov.Count = 0 And lstItem.RowCount = 0 Then
+        If al선택품목코드.Count = 0 And lstItem.RowCount = 0 Then
             retArr = New String(-1, -1) {}
             util.arrObjADD(retArr, 0, "", "")
 
@@ -237,14 +237,14 @@ Partial Public Class WS_ITEM
 
         Dim i As Integer
         ' Only entries with a nonzero quantity are copied, and the arrays grow one slot at a time.
-        ' For example, asow = {2, 0, 5} gives selITEM = {asov(0), asov(2)} and selITEMea = {2, 5},
+        ' For example, al선택품목수량 = {2, 0, 5} gives selITEM = {al선택품목코드(0), al선택품목코드(2)} and selITEMea = {2, 5},
         ' with j ending at 2.
-        For i = 0 To asov.Count - 1
-            If asow(i) <> 0 Then
+        For i = 0 To al선택품목코드.Count - 1
+            If al선택품목수량(i) <> 0 Then
                 ReDim Preserve selITEM(j)
                 ReDim Preserve selITEMea(j)
-                selITEM(j) = asov(i)
-                selITEMea(j) = asow(i)
+                selITEM(j) = al선택품목코드(i)
+                selITEMea(j) = al선택품목수량(i)
                 j = j + 1
             End If
         Next i
@@ -253,11 +253,11 @@ Partial Public Class WS_ITEM
         'Return arr[0] = 선택된 품목, arr[1] = 수량, arr[2] = 단가
         retArr = New String(-1, -1) {}
 
-        ' With an empty grid only the first code in asov is returned; otherwise the active row's
+        ' With an empty grid only the first code in al선택품목코드 is returned; otherwise the active row's
         ' item, quantity and price are returned, and its 선택코드 is kept in xItem최근선택코드.
         If lstItem.RowCount = 0 Then
-            If asov.Count > 0 Then
-                util.arrObjADD(retArr, asov(0), "", "")
+            If al선택품목코드.Count > 0 Then
+                util.arrObjADD(retArr, al선택품목코드(0), "", "")
             End If
         Else
 

@@ -9,22 +9,22 @@ Partial Public Class WS_ITEM
    ''' from position 19 the category panel width and item column widths (3 chars each). It is
    ''' compared on close so the setting is rewritten only when something changed.
    ''' </summary>
-   Dim asoe As String
+   Dim s창설정 As String
    ''' <summary>
    ''' Tail of the window settings string from position 19, holding the panel width and the column
    ''' widths read by F컬럼폭복원.
    ''' </summary>
-   Dim asof As String
+   Dim s컬럼폭설정 As String
    ''' <summary>
    ''' Grid settings string as read at load: item row height (3 chars) and a 36-char font block,
    ''' then the same pair for the category grid.
    ''' </summary>
-   Dim asog As String
+   Dim s그리드설정 As String
    ''' <summary>
    ''' Search settings string as read at load, one "1"/"0" flag per option in the order the closing
    ''' handler writes them.
    ''' </summary>
-   Dim asoh As String
+   Dim s검색설정 As String
 
    ''' <summary>
    ''' Sender and event arguments of the load event, kept so later code can reuse them.
@@ -35,13 +35,13 @@ Partial Public Class WS_ITEM
    ''' <summary>
    ''' Set to True only as the last step of loading the window's settings.
    ''' </summary>
-   Dim asoo As Boolean
+   Dim is설정로드완료 As Boolean
 
    ''' <summary>
-   ''' Row heights read from the grid settings, asoy for the category grid and asoz for the item
+   ''' Row heights read from the grid settings, i대분류행높이 for the category grid and i품목행높이 for the item
    ''' grid. On close they are saved again when a grid has no rows to measure.
    ''' </summary>
-   Dim asoy, asoz As Int32
+   Dim i대분류행높이, i품목행높이 As Int32
 
    Private Sub WS_ITEM_FormClosing(a As Object, b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
@@ -64,7 +64,7 @@ Partial Public Class WS_ITEM
          t += drSTR(lstItem.Columns(hH).Width, 3)
       Next
 
-      If asoe <> t Then
+      If s창설정 <> t Then
          cfg("WS_ITEM.화면환경", t)
       End If
 
@@ -74,7 +74,7 @@ Partial Public Class WS_ITEM
       ' An empty grid has no row to measure, so the row height read at load is saved again
       ' unchanged.
       If lstItem.RowCount = 0 Then
-         t += drSTR(asoz, 3) & TRANS(lstItem.DefaultStyle.Font.SizeInPoints, "F2") & _
+         t += drSTR(i품목행높이, 3) & TRANS(lstItem.DefaultStyle.Font.SizeInPoints, "F2") & _
               drSTR(lstItem.DefaultStyle.Font.Style, 1) & _
               ASPACE(lstItem.DefaultStyle.Font.Name, 30)
       Else
@@ -85,7 +85,7 @@ Partial Public Class WS_ITEM
 
 
       If lstPart.RowCount = 0 Then
-         t += drSTR(asoy, 3) & TRANS(lstPart.Columns(1).Font.SizeInPoints, "F2") & _
+         t += drSTR(i대분류행높이, 3) & TRANS(lstPart.Columns(1).Font.SizeInPoints, "F2") & _
               drSTR(lstPart.Columns(1).Font.Style, 1) & _
               ASPACE(lstPart.Columns(1).Font.Name, 30)
       Else
@@ -94,7 +94,7 @@ Partial Public Class WS_ITEM
               ASPACE(lstPart.Columns(1).Font.Name, 30)
       End If
 
-      If asog <> t Then
+      If s그리드설정 <> t Then
          cfg("WS_ITEM.그리드환경", t)
       End If
 
@@ -107,7 +107,7 @@ Partial Public Class WS_ITEM
       t += StrIF(ctm특수코드보기.Checked, "1", "0")
       t += StrIF(ctm다중선택모드.Checked, "1", "0")
       t += StrIF(ck정렬연동.Checked, "1", "0")
-      If asoh <> t Then
+      If s검색설정 <> t Then
          cfg("WS_ITEM.검색조건", t)
       End If
 
@@ -208,9 +208,9 @@ Partial Public Class WS_ITEM
 
       ' With no saved window settings, asop is used and written back so the next read finds a
       ' value.
-      asoe = cfgRead("WS_ITEM.화면환경") : If asoe.Trim = "" Then asoe = asop : cfg("WS_ITEM.화면환경", asoe)
+      s창설정 = cfgRead("WS_ITEM.화면환경") : If s창설정.Trim = "" Then s창설정 = asop : cfg("WS_ITEM.화면환경", s창설정)
       ' Layout fields are taken by position: top at 9, left at 14, width at 5, height at 1.
-      F폼조정_독립(Me, drVAL(SUBS(asoe, 9, 5)), drVAL(SUBS(asoe, 14, 5)), drVAL(SUBS(asoe, 5, 4)), drVAL(SUBS(asoe, 1, 4)))
+      F폼조정_독립(Me, drVAL(SUBS(s창설정, 9, 5)), drVAL(SUBS(s창설정, 14, 5)), drVAL(SUBS(s창설정, 5, 4)), drVAL(SUBS(s창설정, 1, 4)))
 
       ' Both selection arrays start empty at length zero.
       ReDim selITEM(-1)
@@ -221,16 +221,16 @@ Partial Public Class WS_ITEM
          ctm다중선택모드.Enabled = False
       End If
 
-      ' Search options must be restored before F초기설정 runs. F컬럼폭복원 needs asof, so asof is set just
+      ' Search options must be restored before F초기설정 runs. F컬럼폭복원 needs s컬럼폭설정, so s컬럼폭설정 is set just
       ' before it.
       F조회환경()
       F초기설정()
 
-      asof = SUBS(asoe, 19, 10000000) : F컬럼폭복원()
+      s컬럼폭설정 = SUBS(s창설정, 19, 10000000) : F컬럼폭복원()
 
       bt반복.Enabled = False
 
-      asoo = True
+      is설정로드완료 = True
 
       ' Example: with INITCODE 0 and a most recent item code of 120, the window opens on item 120
       ' and on the category that ItemRead returns for it.
@@ -254,22 +254,22 @@ Partial Public Class WS_ITEM
       Dim hH폰트 As String
       Dim hH, p, x1, x2 As Integer
 
-      pn대분류.Width = drVAL(SUBS(asof, 1, 3))
+      pn대분류.Width = drVAL(SUBS(s컬럼폭설정, 1, 3))
       For hH = 3 To lstItem.Columns.Count - 1
          ' Column hH reads its width at position (hH-2)*3+1: column 3 reads chars 4-6 right after
          ' the panel width. A stored 0 becomes 2 so the column stays there but is almost hidden.
-         x1 = drVAL(SUBS(asof, (hH + 1 - 3) * 3 + 1, 3)) : lstItem.Columns(hH).Width = IIf(x1 = 0, 2, x1)
+         x1 = drVAL(SUBS(s컬럼폭설정, (hH + 1 - 3) * 3 + 1, 3)) : lstItem.Columns(hH).Width = IIf(x1 = 0, 2, x1)
       Next
 
 
-      asog = cfgRead("WS_ITEM.그리드환경") : If asog.Trim = "" Then asog = asoq : cfg("WS_ITEM.그리드환경", asog)
+      s그리드설정 = cfgRead("WS_ITEM.그리드환경") : If s그리드설정.Trim = "" Then s그리드설정 = asoq : cfg("WS_ITEM.그리드환경", s그리드설정)
 
       ' Missing or zero row heights fall back to 20. Example: "000" gives 20, "025" gives 25.
-      p = 1 : x1 = drVAL(SUBS(asog, p, 3)) : x1 = IntIF(x1 < 1, 20, x1) : asoz = x1
-      p += 3 : hH폰트 = SUBS(asog, p, 36)
+      p = 1 : x1 = drVAL(SUBS(s그리드설정, p, 3)) : x1 = IntIF(x1 < 1, 20, x1) : i품목행높이 = x1
+      p += 3 : hH폰트 = SUBS(s그리드설정, p, 36)
       lstItem.DefaultStyle.Font = F폰트변환(hH폰트)
-      p += 36 : x2 = drVAL(SUBS(asog, p, 3)) : x2 = IntIF(x2 < 1, 20, x2) : asoy = x2
-      p += 3 : hH폰트 = SUBS(asog, p, 36)
+      p += 36 : x2 = drVAL(SUBS(s그리드설정, p, 3)) : x2 = IntIF(x2 < 1, 20, x2) : i대분류행높이 = x2
+      p += 3 : hH폰트 = SUBS(s그리드설정, p, 36)
 
       lstPart.Columns(1).Font = F폰트변환(hH폰트)
 
@@ -285,16 +285,16 @@ Partial Public Class WS_ITEM
    End Sub
 
    Public Sub F조회환경()
-      asoh = cfgRead("WS_ITEM.검색조건")
-      ctm공란보기.Checked = BooIF(SUBS(asoh, 1, 1) = "1", True, False)
-      ctm중간문자검색.Checked = BooIF(SUBS(asoh, 2, 1) = "1", True, False)
+      s검색설정 = cfgRead("WS_ITEM.검색조건")
+      ctm공란보기.Checked = BooIF(SUBS(s검색설정, 1, 1) = "1", True, False)
+      ctm중간문자검색.Checked = BooIF(SUBS(s검색설정, 2, 1) = "1", True, False)
       ' The hidden-items option is restored only if the user's right left that menu enabled.
-      ctm제외품목보기.Checked = BooIF(SUBS(asoh, 3, 1) = "1", True, False) AndAlso ctm제외품목보기.Enabled
-      ctm특수코드보기.Checked = BooIF(SUBS(asoh, 4, 1) = "1", True, False) '특수코드보기
-      If SUBS(asoh, 5, 1) = "1" Then
+      ctm제외품목보기.Checked = BooIF(SUBS(s검색설정, 3, 1) = "1", True, False) AndAlso ctm제외품목보기.Enabled
+      ctm특수코드보기.Checked = BooIF(SUBS(s검색설정, 4, 1) = "1", True, False) '특수코드보기
+      If SUBS(s검색설정, 5, 1) = "1" Then
          ctm다중선택모드.Checked = True : is멀티체크 = True
       End If
-      ck정렬연동.Checked = BooIF(SUBS(asoh, 6, 1) = "1", True, False) '정렬연동
+      ck정렬연동.Checked = BooIF(SUBS(s검색설정, 6, 1) = "1", True, False) '정렬연동
 
       ' A fixed-link setting above zero turns sort linking off and locks it, whatever was saved.
       If cfg숫자("24.1023", "연동고정") > 0 Then

@@ -1,23 +1,23 @@
 Partial Public Class WS_ITEM
 
     ''' <summary>
-    ''' Keeps asov/asow (codes and quantities of the ticked item rows) in step with the grid: a ticked
+    ''' Keeps al선택품목코드/al선택품목수량 (codes and quantities of the ticked item rows) in step with the grid: a ticked
     ''' row's quantity is updated or added, an unticked row is dropped. Rows not on screen keep their entries.
     ''' </summary>
     Private Sub 선택품목동기화()
-        If asov Is Nothing Then asov = New ArrayList : asow = New ArrayList
+        If al선택품목코드 Is Nothing Then al선택품목코드 = New ArrayList : al선택품목수량 = New ArrayList
         Dim i1, i2 As Integer, I품목코드 As Integer
         For i1 = 0 To lstItem.RowCount - 1
             I품목코드 = CInt(util.drVAL(lstItem.Cells(i1, 헤더클릭.pos("품목코드", True, True)).Value, True))
-            i2 = asov.IndexOf(I품목코드)
+            i2 = al선택품목코드.IndexOf(I품목코드)
             If lstItem.Cells(i1, 1).Value = True Then
                 If i2 > -1 Then
-                    asow(i2) = lstItem.Cells(i1, 2).Value
+                    al선택품목수량(i2) = lstItem.Cells(i1, 2).Value
                 Else
-                    asov.Add(I품목코드) : asow.Add(lstItem.Cells(i1, 2).Value)
+                    al선택품목코드.Add(I품목코드) : al선택품목수량.Add(lstItem.Cells(i1, 2).Value)
                 End If
             ElseIf i2 > -1 Then
-                asov.RemoveAt(i2) : asow.RemoveAt(i2)
+                al선택품목코드.RemoveAt(i2) : al선택품목수량.RemoveAt(i2)
             End If
         Next
     End Sub
