@@ -8,18 +8,18 @@ Partial Public Class VATMULTI
     ''' Customer code picked in bt거래처_Click or passed into XVAT_F거래검색; reset to 0 before each pick,
     ''' and it stays 0 when the picker returns nothing.
     ''' </summary>
-    Private aphn As Integer
+    Private i선택거래처코드 As Integer
     Private apho As String
     ''' <summary>
     ''' Employee code from the first element MAINUT3.S_EDIT returns; a value below 1 means no
     ''' employee was chosen, and the rest of the pick is skipped.
     ''' </summary>
-    Private aphp As Integer
+    Private i선택사원코드 As Integer
     ''' <summary>
     ''' Employee search text handed to S_EDIT: empty on a button click, the typed text after Enter,
     ''' then replaced by the chosen name.
     ''' </summary>
-    Private aphq As String
+    Private s사원검색어 As String
     ''' <summary>
     ''' Passed with apis to util.cfgRead, and also used as the whole layout string whenever the
     ''' saved one is blank.
@@ -190,22 +190,22 @@ Partial Public Class VATMULTI
 
         Cursor = Cursors.WaitCursor
 
-        aphn = 0
+        i선택거래처코드 = 0
 
         ' apiv tells G_EDIT whether the pick came from the button (True) or from Enter in the text
         ' box (False).
         G = MAINUT3.G_EDIT(0, tb거래처.Text, False, apiv, False, False)
         apiv = True
         ' The first element holds the code as text, compared here as a number; a result of 0
-        ' leaves aphn at 0 and the text box unchanged.
+        ' leaves i선택거래처코드 at 0 and the text box unchanged.
         If G(0) > 0 Then
-            aphn = G(0)
+            i선택거래처코드 = G(0)
             apho = G(1)
             tb거래처.Text = apho
             bt인쇄.Enabled = True
         End If
 
-        ' The search button is marked even when nothing was picked, because aphn was already reset
+        ' The search button is marked even when nothing was picked, because i선택거래처코드 was already reset
         ' to 0.
         bt검색.BackColor = Color.Red
         bt검색.ForeColor = Color.White
@@ -233,16 +233,16 @@ Partial Public Class VATMULTI
         ' typed.
         If apiv Then
             '그리드 포함
-            aphq = ""
+            s사원검색어 = ""
         Else
-            aphq = tb사원.Text
+            s사원검색어 = tb사원.Text
         End If
         apiv = True
-        G = MAINUT3.S_EDIT(0, aphq, False, False)
-        aphp = G(0)
-        If aphp < 1 Then Exit Sub
+        G = MAINUT3.S_EDIT(0, s사원검색어, False, False)
+        i선택사원코드 = G(0)
+        If i선택사원코드 < 1 Then Exit Sub
         tb사원.Text = G(1)
-        aphq = G(1)
+        s사원검색어 = G(1)
 
         bt인쇄.Enabled = True
         bt검색.BackColor = Color.Red
@@ -474,7 +474,7 @@ Partial Public Class VATMULTI
         ' F_INIT runs first; the customer, checkboxes, dates and output option are set after it,
         ' so the search below sees these values.
         F_INIT()
-        aphn = mCust
+        i선택거래처코드 = mCust
         ck특정거래처.Checked = True
         ck미발행체크.Checked = True
         ck카드장부포함.Checked = True

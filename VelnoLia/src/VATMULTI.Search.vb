@@ -73,25 +73,25 @@ Partial Public Class VATMULTI
             ' bit1 and bit2 record which of the customer and employee filters are active. A filter
             ' counts only when its box is ticked and its code is above zero, so a code of 0 means
             ' no filter.
-            If ck특정거래처.Checked AndAlso aphn > 0 Then
+            If ck특정거래처.Checked AndAlso i선택거래처코드 > 0 Then
                 bit1 = 1
             Else
                 bit1 = 0
             End If
-            If ck특정사원.Checked AndAlso aphp > 0 Then
+            If ck특정사원.Checked AndAlso i선택사원코드 > 0 Then
                 bit2 = 1
             Else
                 bit2 = 0
             End If
             ' With both filters, the customer code may match either customer column and the
             ' employee code must also match. With one filter, only that condition is added.
-            ' Example: aphn 5 and aphp 0 with both boxes ticked gives only the customer clause.
+            ' Example: i선택거래처코드 5 and i선택사원코드 0 with both boxes ticked gives only the customer clause.
             If bit1 And bit2 Then
-                SorS = SorS + " WHERE (거래처코드 = " + CType(aphn, String) + " or 매출거래처코드 = " + CType(aphn, String) + ") AND 사원코드 = " + CType(aphp, String)
-            ElseIf ck특정거래처.Checked AndAlso aphn > 0 Then
-                SorS = SorS + " WHERE (거래처코드 = " + CType(aphn, String) + " or 매출거래처코드 = " + CType(aphn, String) + ")"
-            ElseIf ck특정사원.Checked AndAlso aphp > 0 Then
-                SorS = SorS + " WHERE 사원코드 = " + CType(aphp, String)
+                SorS = SorS + " WHERE (거래처코드 = " + CType(i선택거래처코드, String) + " or 매출거래처코드 = " + CType(i선택거래처코드, String) + ") AND 사원코드 = " + CType(i선택사원코드, String)
+            ElseIf ck특정거래처.Checked AndAlso i선택거래처코드 > 0 Then
+                SorS = SorS + " WHERE (거래처코드 = " + CType(i선택거래처코드, String) + " or 매출거래처코드 = " + CType(i선택거래처코드, String) + ")"
+            ElseIf ck특정사원.Checked AndAlso i선택사원코드 > 0 Then
+                SorS = SorS + " WHERE 사원코드 = " + CType(i선택사원코드, String)
             End If
             ' A nonzero fixed branch in config adds a condition requiring both branch columns to
             ' equal it.
