@@ -490,9 +490,9 @@ Partial Public Class WONJANG
 
 
         End With
-        ' arwq is set only on this path; every earlier exit leaves it as it was.
+        ' is출력완료 is set only on this path; every earlier exit leaves it as it was.
         fontBold10.Dispose()
-        arwq = True
+        is출력완료 = True
 
     End Sub
 End Class

@@ -431,12 +431,12 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' Does nothing until arwn is set. When checked it sets both pickers to today. When unchecked
+    ''' Does nothing until is옵션색상사용 is set. When checked it sets both pickers to today. When unchecked
     ''' it spans the month of x가상시계, taking the first eight characters of DTOC output and appending
     ''' "01", with ENDDAY giving the last day.
     ''' </summary>
     Private Sub ck오늘_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
-        If Not arwn Then Return
+        If Not is옵션색상사용 Then Return
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yyyy년 M월 d일 dddd"
         dt2.Format = DateTimePickerFormat.Custom

@@ -1082,7 +1082,7 @@ Partial Public Class WONJANG
             End If
         End If
 
-        arwq = True
+        is출력완료 = True
 
     End Sub
 

@@ -253,13 +253,13 @@ NEXTPROG:
     End Sub
 
     ''' <summary>
-    ''' Initialises the controls, collects the option controls in a fixed order into arvn,
+    ''' Initialises the controls, collects the option controls in a fixed order into 옵션상자목록,
     ''' marks loading as complete, and only then calls 옵션불러오기 and 화면설정.
     ''' </summary>
     Private Sub WONJANG_Load(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         If DEVMOD Then GoTo NEXTPROG
         F로딩초기화()
-        arvn = New Object() {ck일계출력, ck월계출력, ck전체, ck수량, ck단가, ck금액, ck적요, _
+        옵션상자목록 = New Object() {ck일계출력, ck월계출력, ck전체, ck수량, ck단가, ck금액, ck적요, _
         ckVAT, ck단가0, ck로트, rd관리비선택, rd전체관리비, rd매입장, rd매출장, rd기타, ck전체계정, _
         ck수량마이너스, ck지점거래포함, ck현금대체합산, ck개별거래처, ck개별사원, ck개별품목, ck외부파일작성용, _
         rd본지점, rd지점, rd본사, ck구분선표시, ck반제품, ck재공품, ck부재료, ck원재료, ck제품, ck상품, ck예비, _
@@ -273,7 +273,7 @@ NEXTPROG:
         ' button.
         PART아이디별LOAD(si, mi)
         If si.Length > 0 Then bt출력대분류.Visible = False
-        arwn = True
+        is옵션색상사용 = True
 
         옵션불러오기(a, b)
         화면설정(a, b)
@@ -346,7 +346,7 @@ NEXTPROG:
     ''' <summary>
     ''' Timer1 runs only while a job is active. Elapsed seconds are now minus arwr; for example,
     ''' a start of 3600 and a current value of 3725 give IX = 125, which ToTIME formats. When
-    ''' arwq is set, the controls are reset and ascl is shown. If the config number is 0, it
+    ''' is출력완료 is set, the controls are reset and ascl is shown. If the config number is 0, it
     ''' opens as an MDI child of n메인폼.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
@@ -355,7 +355,7 @@ NEXTPROG:
         If IX > 0 Then
             lbTIME.Text = ToTIME(IX, False)
         End If
-        If arwq Then
+        If is출력완료 Then
             F작업중설정(False)
             If cfg숫자(foFOXA73, foFOXA74, "") = 0 Then ascl.MdiParent = n메인폼
             ascl.Show()
@@ -372,12 +372,12 @@ NEXTPROG:
     End Sub
     ''' <summary>
     ''' True means a job is starting: the timer starts, the start time is recorded and inputs
-    ''' are locked. False restores the idle state. Both paths clear arwq, so a stale finish flag
+    ''' are locked. False restores the idle state. Both paths clear is출력완료, so a stale finish flag
     ''' cannot reopen the result form.
     ''' </summary>
     Private Sub F작업중설정(ByVal a As Boolean)
         If DEVMOD Then GoTo NEXTPROG
-        arwq = False
+        is출력완료 = False
         Timer1.Enabled = a
         bt인쇄.Enabled = Not a
         ' The all-accounts box is usable only when idle and with the other-books option

@@ -5,24 +5,24 @@ Partial Public Class WONJANG
     ''' Objects whose Checked and ForeColor are read late-bound by the option-box handler below,
     ''' which recolours every entry in this array.
     ''' </summary>
-    Private arvn() As Object
+    Private 옵션상자목록() As Object
     ''' <summary>
     ''' Gate for the option-box handler: until this is True, ticking a box leaves its colour
     ''' unchanged.
     ''' </summary>
-    Private arwn As Boolean
+    Private is옵션색상사용 As Boolean
     Private asca As Integer
 
     Private Sub 출력조건_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck일계출력.CheckedChanged, ck월계출력.CheckedChanged, ck전체.CheckedChanged, ck수량.CheckedChanged, ck단가.CheckedChanged, ck금액.CheckedChanged, ck적요.CheckedChanged, ckVAT.CheckedChanged, ck단가0.CheckedChanged, ck로트.CheckedChanged, rd관리비선택.CheckedChanged, rd전체관리비.CheckedChanged, rd매입장.CheckedChanged, rd매출장.CheckedChanged, rd기타.CheckedChanged, ck전체계정.CheckedChanged, rdAND.CheckedChanged, rdOR.CheckedChanged, ck수량마이너스.CheckedChanged, ck지점거래포함.CheckedChanged, ck현금대체합산.CheckedChanged, ck개별거래처.CheckedChanged, ck개별사원.CheckedChanged, ck개별품목.CheckedChanged, ck외부파일작성용.CheckedChanged, rd본지점.CheckedChanged, rd지점.CheckedChanged, rd본사.CheckedChanged, ck구분선표시.CheckedChanged, ck반제품.CheckedChanged, ck재공품.CheckedChanged, ck부재료.CheckedChanged, ck원재료.CheckedChanged, ck제품.CheckedChanged, ck상품.CheckedChanged, ck예비.CheckedChanged, ck면세.CheckedChanged, ck과세.CheckedChanged, ck영세.CheckedChanged, ck부가0아님.CheckedChanged, ck한건소계표시.CheckedChanged, ck수량플러스.CheckedChanged, ck제조전표부품표시.CheckedChanged, ck수신처검색.CheckedChanged, ck발신처검색.CheckedChanged, ck건계출력.CheckedChanged, ck동일품명합산_brinoVia.CheckedChanged, ck이력제.CheckedChanged, ck품목별집계.CheckedChanged, ck견적수발주표시.CheckedChanged, rd소비가기준체크_초과.CheckedChanged, rd소비가기준체크_미만.CheckedChanged, rd소비가기준체크_동일.CheckedChanged, ck소비가기준체크.CheckedChanged
         ' Ignore events fired before the gate is opened.
-        If Not arwn Then Exit Sub
+        If Not is옵션색상사용 Then Exit Sub
         ' Every entry is recoloured, not only the sender, so any single change refreshes all
         ' option colours at once.
-        For cc As Integer = 0 To arvn.Length - 1
-            If CBool(arvn(cc).Checked) Then
-                arvn(cc).ForeColor = Color.Blue
+        For cc As Integer = 0 To 옵션상자목록.Length - 1
+            If CBool(옵션상자목록(cc).Checked) Then
+                옵션상자목록(cc).ForeColor = Color.Blue
             Else
-                arvn(cc).ForeColor = Color.Black
+                옵션상자목록(cc).ForeColor = Color.Black
             End If
         Next
     End Sub
@@ -213,6 +213,6 @@ Partial Public Class WONJANG
             ascl.fpS.Cells(asca, 1).Text = ascl.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
         End If
         ' Marks the list as built.
-        arwq = True
+        is출력완료 = True
     End Sub
 End Class

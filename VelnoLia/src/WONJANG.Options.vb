@@ -2,7 +2,7 @@ Partial Public Class WONJANG
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' After F로딩초기화 has ticked the saved options and the gate arwn is open, the option boxes are
+    ''' After F로딩초기화 has ticked the saved options and the gate is옵션색상사용 is open, the option boxes are
     ''' coloured once the way the option handler colours them on a change.
     ''' </summary>
     Private Sub 옵션불러오기(ByVal a As Object, ByVal b As System.EventArgs)

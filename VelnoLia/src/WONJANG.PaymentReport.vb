@@ -596,7 +596,7 @@ Partial Public Class WONJANG
 		
 		' Set only when the method reaches its end; the early exits leave it unchanged.
 		asgjfont.Dispose()
-		arwq = True
+		is출력완료 = True
 	End Sub
 	
 End Class

@@ -649,7 +649,7 @@ Partial Public Class WONJANG
             ' This flag is set only when every sheet has been built. Each early return leaves it
             ' unchanged.
             bFontBot.Dispose()
-            arwq = True
+            is출력완료 = True
         End With
     End Sub
 

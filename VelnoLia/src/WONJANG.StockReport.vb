@@ -271,8 +271,8 @@ Partial Public Class WONJANG
             .Cells(0, cols, (.RowCount - 1), cols + colDates.Length - 1).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center '필드 크기만큼 셀 병합
             .Cells(0, ascl.pos("비고", True), (.RowCount - 1), ascl.pos("비고", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center '비고는 세로-중간
         End With
-        ' arwq is set only when a sheet was actually built. Both early exits leave it unchanged.
-        arwq = True
+        ' is출력완료 is set only when a sheet was actually built. Both early exits leave it unchanged.
+        is출력완료 = True
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Partial Public Class WONJANG
 	''' <summary>
 	''' Set to True once asgl has filled the grid.
 	''' </summary>
-	Dim arwq As Boolean
+	Dim is출력완료 As Boolean
 
 	''' <summary>
 	''' ascw holds the source rows; ascx, ascy and ascz are searched with DefaultView.Find, which
@@ -208,7 +208,7 @@ Partial Public Class WONJANG
             End With
             '
             fnt.Dispose()
-            arwq = True
+            is출력완료 = True
         End If
 
 
