@@ -8,17 +8,17 @@ Partial Public Class XMEMO_editNew
     ''' Checked on every timer tick in tm1Sec창닫기_Tick, and the form closes on the first tick after this
     ''' becomes True.
     ''' </summary>
-    Dim aucy As Boolean
+    Dim is창닫기예약 As Boolean
 
     ''' <summary>
     ''' Becomes True only after F덧글저장 commits a save.
     ''' </summary>
-    Dim audf As Boolean
+    Dim is저장됨 As Boolean
     ''' <summary>
     ''' Raw photo bytes. F덧글저장 saves them as-is and also makes the thumbnail from them, and Nothing
     ''' here leaves the thumbnail Nothing.
     ''' </summary>
-    Dim audn() As Byte
+    Dim b사진원본() As Byte
     ''' <summary>
     ''' Argument for a process that tm1Sec창닫기_Tick starts once and then clears, so an empty string means
     ''' nothing is waiting.
@@ -27,7 +27,7 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' Compared with the text passed to F덧글저장, and equal text skips the save entirely.
     ''' </summary>
-    Dim audt As String
+    Dim s마지막저장글 As String
 
     ''' <summary>
     ''' Filled by F덧글색상읽기 as parallel arrays: each row's value goes into aueg, and the colour at the
@@ -49,7 +49,7 @@ Partial Public Class XMEMO_editNew
     ''' work, and a failed clock sync returns False when showMessage is True.
     ''' </summary>
     Private Function F덧글저장(ByVal memoText As String, Optional ByVal showMessage As Boolean = True) As Boolean
-        If memoText = audt Then Return False
+        If memoText = s마지막저장글 Then Return False
         If Not util.F시계동기화(False, False) Then
             If showMessage = True Then
                 MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811378), MsgBoxStyle.Information, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811432))
@@ -68,10 +68,10 @@ Partial Public Class XMEMO_editNew
         Dim imgtmp As Image = Nothing
         Dim thumbnail() As Byte
         Try
-            ' If audn is Nothing, audn.Length throws here, and the Catch below leaves thumbnail as
+            ' If b사진원본 is Nothing, b사진원본.Length throws here, and the Catch below leaves thumbnail as
             ' Nothing instead of stopping the save.
-            Using M As New System.IO.MemoryStream(audn, 0, audn.Length)
-                M.Write(audn, 0, audn.Length)
+            Using M As New System.IO.MemoryStream(b사진원본, 0, b사진원본.Length)
+                M.Write(b사진원본, 0, b사진원본.Length)
                 M.Position = 0
                 Dim srcImg As Image = Image.FromStream(M, True)
                 ' Scales the photo to a fixed 77x60 before it is encoded as JPEG for the thumbnail
@@ -111,14 +111,14 @@ Partial Public Class XMEMO_editNew
             cmd.CommandText = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811636)
 
             cmd.Parameters.Add(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811800), OleDb.OleDbType.VarBinary)
-            cmd.Parameters.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811814)).Value = audn
+            cmd.Parameters.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811814)).Value = b사진원본
             cmd.Parameters.Add(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811828), OleDb.OleDbType.VarBinary)
             cmd.Parameters.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811844)).Value = thumbnail
 
             ' For one particular database type, a missing photo is replaced by a one-byte array in
             ' both binary parameters instead of a null.
             If config.XDB = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811860) Then
-                If audn Is Nothing Then
+                If b사진원본 Is Nothing Then
                     Dim buff(0) As Byte
                     buff(0) = CByte(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811870))
                     cmd.Parameters.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3811876)).Value = buff
@@ -131,7 +131,7 @@ Partial Public Class XMEMO_editNew
             cmd.ExecuteNonQuery() 'select문 이 아니면 사용.
             trans1.Commit() '커밋  
             F덧글갱신(False)
-            audf = True
+            is저장됨 = True
             Return True
         Catch e As Exception
             trans1.Rollback()
@@ -226,7 +226,7 @@ Partial Public Class XMEMO_editNew
 
     ''' <summary>
     ''' Does nothing while config.x절전모드 is True. Otherwise it starts any queued process once,
-    ''' clearing audo, then closes if aucy is set.
+    ''' clearing audo, then closes if is창닫기예약 is set.
     ''' </summary>
     Private Sub tm1Sec창닫기_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tm1Sec창닫기.Tick
         If config.x절전모드 = True Then Return
@@ -236,7 +236,7 @@ Partial Public Class XMEMO_editNew
                 audo = ""
             End If
         End If
-        If aucy = True Then
+        If is창닫기예약 = True Then
             Close()
         End If
         ' Stopping and starting again resets the timer so the next tick comes a full interval

@@ -41,7 +41,7 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' File name of the attachment being uploaded.
     ''' </summary>
-    Private auds As String
+    Private s첨부파일명 As String
     ''' <summary>
     ''' Column lookups of the body sheet and the viewport ShowRow scrolls.
     ''' </summary>

@@ -28,7 +28,7 @@ Partial Public Class XMEMO_editNew
     ''' Highest row key seen so far in the reply listing. Any row above it counts as newly arrived;
     ''' when auei is set, that row may trigger a body or attachment reload in F덧글갱신.
     ''' </summary>
-    Dim audp As Integer
+    Dim i최종덧글키 As Integer
 
     Dim audq As DataTable '최초열기로딩 .
 
@@ -49,7 +49,7 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' Rows from the most recent F덧글갱신 query, replaced on every refresh.
     ''' </summary>
-    Dim audz As DataTable
+    Dim dt덧글갱신결과 As DataTable
 
     Dim auea As String '본문 게시글 아이디 
     Dim aueb As String '본문 게시글 IP번호
@@ -68,7 +68,7 @@ Partial Public Class XMEMO_editNew
     ''' Busy flag for F덧글갱신. The timer sets it before starting a thread and skips ticks while it is
     ''' set. F덧글갱신 clears it on every exit path so later ticks can run again.
     ''' </summary>
-    Dim auel As Boolean
+    Dim is덧글갱신중 As Boolean
     ''' <summary>
     ''' Thread started by each timer tick to run aujp.
     ''' </summary>
@@ -214,10 +214,10 @@ Partial Public Class XMEMO_editNew
         Dim nReply As Integer
         Dim bAlerted, bChanged, bReloadAttach, bReloadBody, bNewReply, bNoAlert, bFlag As Boolean
         If autokey = 0 Then
-            auel = False
+            is덧글갱신중 = False
             Return
         End If
-        auel = True
+        is덧글갱신중 = True
         Dim adapter As OleDbDataAdapter
         Dim conn As New OleDbConnection(config.ConnStr)
         Dim sReaders, sPopup As String
@@ -227,17 +227,17 @@ Partial Public Class XMEMO_editNew
         Dim sNew As String
         sql = "" & autokey & "" & autokey & ""
         adapter = New OleDbDataAdapter(sql, conn)
-        audz = New DataTable
+        dt덧글갱신결과 = New DataTable
         Try
             conn.Open()
-            adapter.Fill(audz)
-            ' The read record shares the Try block, so if it fails the refresh stops and auel is
+            adapter.Fill(dt덧글갱신결과)
+            ' The read record shares the Try block, so if it fails the refresh stops and is덧글갱신중 is
             ' cleared.
             XMEMO.F읽음기록(aucu, conn, autokey)
         Catch ex As Exception
             conn.Close()
             util.F에러리포트("" & ex.Message, "", False)
-            auel = False
+            is덧글갱신중 = False
             Return
         Finally
             conn.Close()
@@ -258,8 +258,8 @@ Partial Public Class XMEMO_editNew
         sReaders = ""
         sPopup = ""
         audy.Clear()
-        For i = 0 To audz.Rows.Count - 1
-            Dim row As DataRow = audz.Rows(i)
+        For i = 0 To dt덧글갱신결과.Rows.Count - 1
+            Dim row As DataRow = dt덧글갱신결과.Rows(i)
             sTo = util.NullToStr(row(""))
             sIP = util.NullToStr(row(""))
             XMEMO.F읽은사람(CStr(row("")), sIP, sReaders)
@@ -273,7 +273,7 @@ Partial Public Class XMEMO_editNew
                 ' sAll, so regrouping counts as a change.
                 If sDate <> util.drLEFT(CStr(row("")), 10) Then
                     sDate = util.drLEFT(CStr(row("")), 10)
-                    auiq(audz.Rows(i), "", sDate & "" & util.YOIL(util.CTOD(sDate), False) & "", sReaders)
+                    auiq(dt덧글갱신결과.Rows(i), "", sDate & "" & util.YOIL(util.CTOD(sDate), False) & "", sReaders)
                     sAll &= sDate
                 End If
                 nReply += 1
@@ -281,7 +281,7 @@ Partial Public Class XMEMO_editNew
                 auee = CStr(row(""))
                 sAll &= row("") & row("") & row("") & sReaders
                 sReplies &= row("") & row("") & row("")
-                auiq(audz.Rows(i), "", CStr(row("")), sReaders)
+                auiq(dt덧글갱신결과.Rows(i), "", CStr(row("")), sReaders)
                 ' A reply from the current user stores its values in auea, aueb and auec. Any
                 ' other reply updates the popup label, but only when the text differs.
                 If row("") = config.xID Then
@@ -302,10 +302,10 @@ Partial Public Class XMEMO_editNew
                     End If
                 End If
             End If
-            ' High-water mark example: with audp at 40 and rows 41 and 42 arriving, audp ends at
+            ' High-water mark example: with i최종덧글키 at 40 and rows 41 and 42 arriving, i최종덧글키 ends at
             ' 42. Each of those rows has its first six characters checked for a reload.
-            If row("") > audp Then
-                audp = CInt(row(""))
+            If row("") > i최종덧글키 Then
+                i최종덧글키 = CInt(row(""))
                 If auei Then
                     Dim sKind As String = util.drLEFT(CStr(row("")), 6)
                     If sKind = "" Then
@@ -359,7 +359,7 @@ Partial Public Class XMEMO_editNew
         ElseIf sAll <> audv Then
             bChanged = True
             audv = sAll
-        ElseIf audz.Rows.Count <= 1 Then
+        ElseIf dt덧글갱신결과.Rows.Count <= 1 Then
             bChanged = True
         End If
         ' Changes that raised no alert set aucz and aude instead.
@@ -400,7 +400,7 @@ Partial Public Class XMEMO_editNew
         If bNewReply And Not auct And Not (audw = "") Then
             Text = audw
         End If
-        auel = False
+        is덧글갱신중 = False
     End Sub
 
     ''' <summary>
@@ -419,15 +419,15 @@ Partial Public Class XMEMO_editNew
     End Sub
 
     ''' <summary>
-    ''' Ticks are skipped in config.x절전모드. auel is set before the thread starts, so a quick next
+    ''' Ticks are skipped in config.x절전모드. is덧글갱신중 is set before the thread starts, so a quick next
     ''' tick already sees the refresh as busy. aujp receives True.
     ''' </summary>
     Private Sub tm덧글갱신_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tm덧글갱신.Tick
         If config.x절전모드 Then
             Return
         End If
-        If autokey > 0 AndAlso Not auel Then
-            auel = True
+        If autokey > 0 AndAlso Not is덧글갱신중 Then
+            is덧글갱신중 = True
             auen = New Thread(AddressOf aujp)
             auen.Start(True)
         End If

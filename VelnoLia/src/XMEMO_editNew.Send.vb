@@ -301,8 +301,8 @@ Partial Public Class XMEMO_editNew
                 End If
             End If
 
-            If audf Then
-                audf = False
+            If is저장됨 Then
+                is저장됨 = False
                 ' Focus returns to the cleared input box for the next comment.
                 tb발신문자.Text = "" : tb발신문자.Focus()
             End If
@@ -313,13 +313,13 @@ Partial Public Class XMEMO_editNew
     End Sub
 
     ''' <summary>
-    ''' Reads a file into audn and posts an attachment comment through F덧글저장. The whole read happens
+    ''' Reads a file into b사진원본 and posts an attachment comment through F덧글저장. The whole read happens
     ''' on the UI thread.
     ''' </summary>
     Private Sub AttachFileMake(ByVal FilenameX As String)
 
-        ' auds is set before the size check, so a rejected file still replaces the stored name.
-        auds = IO.Path.GetFileName(FilenameX)
+        ' s첨부파일명 is set before the size check, so a rejected file still replaces the stored name.
+        s첨부파일명 = IO.Path.GetFileName(FilenameX)
 
         ' The limit is 11,000,000 bytes in decimal. Example: a file of 11,000,001 bytes is
         ' refused, while one of exactly 11,000,000 passes.
@@ -339,9 +339,9 @@ Partial Public Class XMEMO_editNew
             fs = New FileStream(FilenameX, FileMode.Open, FileAccess.Read, FileShare.Read)
             r = New StreamReader(fs)
             ' The buffer is sized to the whole file and filled in one Read call.
-            audn = New Byte(fs.Length - 1) {}
+            b사진원본 = New Byte(fs.Length - 1) {}
 
-            fs.Read(audn, 0, fs.Length)
+            fs.Read(b사진원본, 0, fs.Length)
 
         Catch ex As Exception
             tb발신문자.Text = ""
@@ -354,14 +354,14 @@ Partial Public Class XMEMO_editNew
             If fs IsNot Nothing Then fs.Close()
         End Try
 
-        F덧글저장("파일을 첨부 : " & auds, True)
+        F덧글저장("파일을 첨부 : " & s첨부파일명, True)
         tb발신문자.Text = "" '입력중인문장 지우기
         Cursor = Cursors.Arrow
 
     End Sub
 
     ''' <summary>
-    ''' Checks the size, shows audt, and hands the path to a new thread running aujq. This method
+    ''' Checks the size, shows s마지막저장글, and hands the path to a new thread running aujq. This method
     ''' returns without waiting for that thread.
     ''' </summary>
     Private Sub AttachFileSend(ByVal FilenameX As String)
@@ -373,7 +373,7 @@ Partial Public Class XMEMO_editNew
             Exit Sub
         End If
 
-        tb발신문자.Text = audt
+        tb발신문자.Text = s마지막저장글
 
         Application.DoEvents()
 
@@ -388,21 +388,21 @@ Partial Public Class XMEMO_editNew
 
         '검사를 마친, 11메가 바이트 이하이고 & 새로운 파일이다.
 
-        auds = IO.Path.GetFileName(FilenameX)
+        s첨부파일명 = IO.Path.GetFileName(FilenameX)
 
         Dim fs As FileStream
         Dim r As StreamReader
         Try
             fs = New FileStream(FilenameX, FileMode.Open, FileAccess.Read, FileShare.Read)
             r = New StreamReader(fs)
-            audn = New Byte(fs.Length - 1) {}
+            b사진원본 = New Byte(fs.Length - 1) {}
 
-            fs.Read(audn, 0, fs.Length)
+            fs.Read(b사진원본, 0, fs.Length)
 
 
             ' The attachment comment is posted only after the read succeeds; on failure nothing is
             ' posted.
-            F덧글저장("파일을 첨부 : " & auds, True)
+            F덧글저장("파일을 첨부 : " & s첨부파일명, True)
             tb발신문자.Text = "" '입력중인문장 지우기
             Exit Sub
 
@@ -504,10 +504,10 @@ Partial Public Class XMEMO_editNew
 
             Dim row As DataRow = dt싸이트MemoFiles.Rows(0)
             Try
-                ' The stored bytes replace whatever audn held from earlier attachments.
-                audn = CType(row("파일Byte"), Byte())
-                Using fs As New MemoryStream(audn, 0, audn.Length)
-                    fs.Write(audn, 0, audn.Length)
+                ' The stored bytes replace whatever b사진원본 held from earlier attachments.
+                b사진원본 = CType(row("파일Byte"), Byte())
+                Using fs As New MemoryStream(b사진원본, 0, b사진원본.Length)
+                    fs.Write(b사진원본, 0, b사진원본.Length)
                 End Using
 
 
@@ -525,7 +525,7 @@ Partial Public Class XMEMO_editNew
                     di.Create()
                 End If
                 ' An existing file of the same name is overwritten.
-                File.WriteAllBytes(저장경로, audn)
+                File.WriteAllBytes(저장경로, b사진원본)
 
                 If MsgBox("다음 파일을 실행합니다.", MsgBoxStyle.YesNo, FILENAME) = MsgBoxResult.Yes Then
                     If ctm화면고정.Checked Then XMEMO.F창최소화(False)
