@@ -4,15 +4,15 @@ Partial Public Class XVATedit
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' avsn gates the second tab: TabControl1_SelectedIndexChanged forces tab 0 while it is False,
+    ''' is수정1입력완료 gates the second tab: TabControl1_SelectedIndexChanged forces tab 0 while it is False,
     ''' and only bt입력완료_수정1_Click sets it True.
     ''' </summary>
-    Dim avsn As Boolean
+    Dim is수정1입력완료 As Boolean
     ''' <summary>
-    ''' avtw is a re-entry guard. Setting SelectedIndex inside the tab handler raises the same event
+    ''' is탭변경중 is a re-entry guard. Setting SelectedIndex inside the tab handler raises the same event
     ''' again, and the flag makes that inner call return at once.
     ''' </summary>
-    Dim avtw As Boolean
+    Dim is탭변경중 As Boolean
 
     Private Sub Fp수정2_EditModeOn(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fp수정2.EditModeOn
         ' The editor is recognised by its type, so date and other cells keep their default look
@@ -154,14 +154,14 @@ Partial Public Class XVATedit
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
-        If avtw Then Exit Sub
-        avtw = True
+        If is탭변경중 Then Exit Sub
+        is탭변경중 = True
 
         ' The zero comparisons rely on VB converting False to 0. The check runs after the switch,
         ' so a refused selection snaps back to the first tab.
-        If TabPage2.Enabled = 0 Or avsn = 0 Then TabControl1.SelectedIndex = 0
+        If TabPage2.Enabled = 0 Or is수정1입력완료 = 0 Then TabControl1.SelectedIndex = 0
         If TabControl1.SelectedIndex = 1 Then tb거래처.Focus()
-        avtw = False
+        is탭변경중 = False
     End Sub
     Private Sub TabControl1_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.TabIndexChanged
 
@@ -245,8 +245,8 @@ Partial Public Class XVATedit
         Me.Close()
     End Sub
     Private Sub bt입력완료_수정1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt입력완료_수정1.Click
-        ' avsn must be set before the tab switch, or the tab handler would force tab 0 back.
-        avsn = True
+        ' is수정1입력완료 must be set before the tab switch, or the tab handler would force tab 0 back.
+        is수정1입력완료 = True
         TabControl1.SelectedIndex = 1
     End Sub
 
