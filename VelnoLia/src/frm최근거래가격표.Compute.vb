@@ -5,16 +5,16 @@ Partial Public Class frm최근거래가격표
 #Region " 최근거래가격표 "
 #Region " Fields "
     ''' <summary>
-    ''' rug indexes config.a단가처리법 and must stay between 1 and that array's length.
+    ''' i단가처리법 indexes config.a단가처리법 and must stay between 1 and that array's length.
     ''' </summary>
-    Dim rug, ruh, rui, ruj As Integer
+    Dim i단가처리법, ruh, rui, ruj As Integer
     Dim ruk As Decimal
 #End Region
 
 #Region " Methods "
 
     ''' <summary>
-    ''' Reads and clamps settings, picks rug, and can total a year of sales. It then titles the
+    ''' Reads and clamps settings, picks i단가처리법, and can total a year of sales. It then titles the
     ''' window and appends rows to FpS through ruq, rur, F최근거래내역읽기, ruu or F최종단가선택. Finally it selects the
     ''' first visible row.
     ''' </summary>
@@ -35,7 +35,7 @@ Partial Public Class frm최근거래가격표
         End If
         conn = New OleDbConnection(config.ConnStr)
         conn.Open()
-        rug = System.Convert.ToInt32(util.cfg숫자(Etc.dncox(1511702), Etc.dncox(1511726), ""))
+        i단가처리법 = System.Convert.ToInt32(util.cfg숫자(Etc.dncox(1511702), Etc.dncox(1511726), ""))
         ruh = System.Convert.ToInt32(util.cfg숫자(Etc.dncox(1511732), Etc.dncox(1511754), ""))
         rui = System.Convert.ToInt32(util.cfg숫자(Etc.dncox(1511760), Etc.dncox(1511784), ""))
         ruj = System.Convert.ToInt32(util.cfg숫자(Etc.dncox(1511790), Etc.dncox(1511814), ""))
@@ -47,26 +47,26 @@ Partial Public Class frm최근거래가격표
             Dim li_거래처번호 As Integer = util.IntIF(Me.KIND = 22 Or Me.KIND = 23, Me.DAECHE, Me.CUST)
             If li_거래처번호 > 0 Then
                 Dim li_pricemant As Integer = CInt(DBUtil.GuraeReadFast(conn, Etc.dncox(1511884), li_거래처번호, False, False))
-                If li_pricemant > 0 Then rug = li_pricemant
+                If li_pricemant > 0 Then i단가처리법 = li_pricemant
             End If
         End If
 
         ' This check runs after the account override, so a bad override is also caught. For
-        ' example, rug 0 is stored and used as 8.
-        If rug < 1 Or rug > config.a단가처리법.Length Then
+        ' example, i단가처리법 0 is stored and used as 8.
+        If i단가처리법 < 1 Or i단가처리법 > config.a단가처리법.Length Then
             util.cfg(Etc.dncox(1511904), 8)
-            rug = 8
+            i단가처리법 = 8
         End If
-        ' Forces cfgFJUNINP16 to 1 and rug values above 4 down to 1, saving both.
+        ' Forces cfgFJUNINP16 to 1 and i단가처리법 values above 4 down to 1, saving both.
         If config.MAINWORK = Etc.dncox(1511928) Then
             util.cfg(Etc.dncox(1511934), 1)
             config.cfgFJUNINP16 = 1
             is메뉴창띄우기 = False
-            If rug > 4 Then util.cfg(Etc.dncox(1511956), 1) : rug = 1
+            If i단가처리법 > 4 Then util.cfg(Etc.dncox(1511956), 1) : i단가처리법 = 1
         End If
         ' The connection is closed before the early exit because nothing later closes it on this
         ' path.
-        If rug = 23 And Not MainUt.F특수업종(24) Then
+        If i단가처리법 = 23 And Not MainUt.F특수업종(24) Then
             conn.Close()
             MsgBox(Etc.dncox(1511980))
             Me.ret_price = 0
@@ -122,11 +122,11 @@ Partial Public Class frm최근거래가격표
             Next
         End If
         If Not Me.최근단가조회(conn) Then conn.Close() : Exit Sub
-        ' rug 13 always calls rur, even when the menu flag is off.
-        If (Me.is메뉴창띄우기 And rug <> 8 And rug <> 23 And rug <> 24) Or rug = 13 Then Me.rur(conn)
-        ' Runs with the menu flag on, or for rug 8 or 23 even with it off.
-        If Me.is메뉴창띄우기 Or (rug = 8 Or rug = 23) Then
-            If rug = 23 And Me.mSa > 0 Then
+        ' i단가처리법 13 always calls rur, even when the menu flag is off.
+        If (Me.is메뉴창띄우기 And i단가처리법 <> 8 And i단가처리법 <> 23 And i단가처리법 <> 24) Or i단가처리법 = 13 Then Me.rur(conn)
+        ' Runs with the menu flag on, or for i단가처리법 8 or 23 even with it off.
+        If Me.is메뉴창띄우기 Or (i단가처리법 = 8 Or i단가처리법 = 23) Then
+            If i단가처리법 = 23 And Me.mSa > 0 Then
                 Me.F최근거래내역읽기(conn)
             ElseIf dt복수품목용_일반_사원최종거래단가 Is Nothing Then
                 Me.ruu(conn)

@@ -37,13 +37,13 @@ Partial Public Class frm최근거래가격표
             Select Case cb비고활용.SelectedIndex
                 Case 1       '매입비고
                     If FpS매입.RowCount > 0 Then
-                        ret_bigo = FpS매입.Cells(rwm, Me.ruf.pos(eaFkVdCf4(1524850), True, True)).Text
+                        ret_bigo = FpS매입.Cells(rwm, Me.fpu매입.pos(eaFkVdCf4(1524850), True, True)).Text
 
                         ' With the box checked, the purchase row's quantity becomes ret_ea, and
                         ' 매입수량적용 stops the sales quantity below from overwriting it.
                         If ck매입수량호출.Checked Then
                             cfg(eaFkVdCf4(1524858), eaFkVdCf4(1524902))     '최근단가 최근거래
-                            ret_ea = CDec(drVAL(FpS매입.Cells(rwm, Me.ruf.pos(eaFkVdCf4(1524908), True, True)).Text, True))
+                            ret_ea = CDec(drVAL(FpS매입.Cells(rwm, Me.fpu매입.pos(eaFkVdCf4(1524908), True, True)).Text, True))
                             매입수량적용 = True
                         End If
                     End If
@@ -163,7 +163,7 @@ Partial Public Class frm최근거래가격표
     ''' message is shown.
     ''' </summary>
     Private Sub cb매입내역조건_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb매입내역조건.SelectedIndexChanged
-        If rud = False Then Exit Sub
+        If is로드완료 = False Then Exit Sub
         cfgFJUNLASTIB = cb매입내역조건.SelectedIndex
         cfg(eaFkVdCf4(1525088), CStr(cfgFJUNLASTIB))  '최근거래기준 매입내역
         If cfgFJUNLASTIB = 0 Then

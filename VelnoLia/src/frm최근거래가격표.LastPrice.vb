@@ -26,12 +26,12 @@ Partial Public Class frm최근거래가격표
         Else
             sSQL2 = " AND 품명코드 IN(" & drLEFT(sSQL2, sSQL2.Length - 1) & ")"
         End If
-        ' rtw is the last year searched and rtx the first. With cfgPRICE_YEAR = 3 the span is
-        ' rtw-2 through rtw. When the setting is 0 or less, rtx keeps whatever value it had from
+        ' i최신연도 is the last year searched and i최초연도 the first. With cfgPRICE_YEAR = 3 the span is
+        ' i최신연도-2 through i최신연도. When the setting is 0 or less, i최초연도 keeps whatever value it had from
         ' an earlier call, and it is then raised to svSTARTYEAR if it is lower.
-        rtw = CTOD(mdate).Year
-        If cfgPRICE_YEAR > 0 Then rtx = rtw - (cfgPRICE_YEAR) + 1
-        If rtx < svSTARTYEAR Then rtx = svSTARTYEAR
+        i최신연도 = CTOD(mdate).Year
+        If cfgPRICE_YEAR > 0 Then i최초연도 = i최신연도 - (cfgPRICE_YEAR) + 1
+        If i최초연도 < svSTARTYEAR Then i최초연도 = svSTARTYEAR
 
         Dim sSQL3 As String
         sSQL3 = ""
@@ -50,7 +50,7 @@ Partial Public Class frm최근거래가격표
             sSQL3 = sSQL2 & " AND ((거래처) = " & CStr(cust) & ")" & " AND 매입매출 = " & CStr(cust) & " "
         End If
         sSQL1 = ""
-        sSQL1 = UNION_ALL_전표(rtw, rtx, sSQL1, -1)
+        sSQL1 = UNION_ALL_전표(i최신연도, i최초연도, sSQL1, -1)
         ' DECODE takes 외화금액 when it is present and falls back to 금액 when it is null. 총액 and 세액 are
         ' quantity-weighted sums, so F최종단가선택 can divide them by 수량 to get a unit value.
         sSQL1 = "SELECT INTEGER(거래형태) AS 거래순번,전표.매입매출,sum(수량) as 수량,sum(DECODE(외화금액,null,금액,외화금액)) as 금액,sum(수량*단가) as 총액,sum(수량*세액) as 세액 FROM (" & sSQL1 & " ) 전표"
@@ -75,7 +75,7 @@ Partial Public Class frm최근거래가격표
     End Function
 
     ''' <summary>
-    ''' rty holds the current row's transaction type. rug and ruh are only compared in F최종단가선택: rug = 8
+    ''' rty holds the current row's transaction type. i단가처리법 and ruh are only compared in F최종단가선택: i단가처리법 = 8
     ''' enables the fallbacks, and ruh picks which one runs.
     ''' </summary>
     Private rty As Integer
@@ -191,13 +191,13 @@ EndIf1:
                 End If
                 ' A matched row priced at zero does not stop the scan, so the next row in PRT
                 ' order is tried.
-                If ret_price <> 0 Then rtu = True : Exit For
+                If ret_price <> 0 Then is조기종료 = True : Exit For
             End If
             drv = Nothing
         Next i
         ' The customer price-grade fallback only runs when no row produced a price and ruh = 2.
         ' Cases 1, 3 and 4 leave ret_price at 0.
-        If (rug = 8) And (ret_price = 0) And ((CUST > 0) Or (DAECHE > 0)) Then
+        If (i단가처리법 = 8) And (ret_price = 0) And ((CUST > 0) Or (DAECHE > 0)) Then
             Select Case ruh
                 Case 4
                 Case 1
@@ -250,19 +250,19 @@ EndIf1:
             End Select
         End If
         ' This fallback does not set bFound, so the rule below can still reset its price to zero.
-        If (rug = 8) And (ret_price = 0) And ((KIND = 15 Or KIND = 16 Or KIND = 20)) Then
+        If (i단가처리법 = 8) And (ret_price = 0) And ((KIND = 15 Or KIND = 16 Or KIND = 20)) Then
             Select Case ruh
                 Case 1
                 Case Else
                     ret_price = CType(ItemReadFast(conn, "출력단가", ITEMCODE, False, False), Decimal)
             End Select
         End If
-        ' When no row matched and rug is 8 or 23, any price from the line-211 fallback is cleared.
+        ' When no row matched and i단가처리법 is 8 or 23, any price from the line-211 fallback is cleared.
         ' The ruh = 2 fallback survives because it sets bFound.
-        If Not bFound AndAlso cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 AndAlso (rug = 8 Or rug = 23) Then
+        If Not bFound AndAlso cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 AndAlso (i단가처리법 = 8 Or i단가처리법 = 23) Then
             ret_price = 0.0#
         End If
-        ' The result is only passed back through ret_ea, ret_price, rts and rtu.
+        ' The result is only passed back through ret_ea, ret_price, rts and is조기종료.
         Return True
     End Function
 End Class

@@ -7,16 +7,16 @@ Partial Public Class frm최근거래가격표
     ''' <summary>
     ''' Newest year scanned (the year of mDate); the year loop counts down from here.
     ''' </summary>
-    Private rtw As Integer
+    Private i최신연도 As Integer
     ''' <summary>
     ''' Oldest year scanned. If cfgPRICE_YEAR is not positive, it keeps its earlier value (0 on
     ''' first load) and is then raised to svSTARTYEAR.
     ''' </summary>
-    Private rtx As Integer
+    Private i최초연도 As Integer
     ''' <summary>
     ''' Fallback layout string, used when cfgRead returns blank text for the key in rua.
     ''' </summary>
-    Private rtz As String
+    Private s기본화면설정 As String
     ''' <summary>
     ''' Tail of rub starting at character 19: panel height, then column widths, then option
     ''' characters.
@@ -25,13 +25,13 @@ Partial Public Class frm최근거래가격표
     ''' <summary>
     ''' Set to true only after Load has finished, just before frm최근거래가격표_Activated is called.
     ''' </summary>
-    Private rud As Boolean
+    Private is로드완료 As Boolean
     Private rue As fp유틸
     ''' <summary>
     ''' Grid helper for the purchase grid, built in FP정의. Load relies on its pos lookups, so FP정의
     ''' must run before Load.
     ''' </summary>
-    Private ruf As fp유틸
+    Private fpu매입 As fp유틸
 #Region " Windows Form Designer generated code "
 
 #End Region
@@ -104,14 +104,14 @@ Partial Public Class frm최근거래가격표
                     End If
                 End If
             End If
-            rtw = CTOD(mDate).Year
+            i최신연도 = CTOD(mDate).Year
             If config.cfgPRICE_YEAR > 0 Then
-                rtx = rtw - config.cfgPRICE_YEAR + 1
+                i최초연도 = i최신연도 - config.cfgPRICE_YEAR + 1
             End If
             ' Clamps the range so no year before svSTARTYEAR is queried. This also covers the case
-            ' where rtx was never set.
-            If rtx < config.svSTARTYEAR Then
-                rtx = config.svSTARTYEAR
+            ' where i최초연도 was never set.
+            If i최초연도 < config.svSTARTYEAR Then
+                i최초연도 = config.svSTARTYEAR
             End If
             ' A single table collects rows from every year, because Fill appends to it.
             myDt = New DataTable
@@ -130,9 +130,9 @@ Partial Public Class frm최근거래가격표
                     포스매입SQL문2 = "select * from view폼가매출 where 거래처코드=0 and 품목코드='"
                 End If
             End If
-            ' Walks from newest to oldest year. For example, cfgPRICE_YEAR = 3 visits rtw, rtw-1
-            ' and rtw-2.
-            For iX = rtw To rtx Step -1
+            ' Walks from newest to oldest year. For example, cfgPRICE_YEAR = 3 visits i최신연도, i최신연도-1
+            ' and i최신연도-2.
+            For iX = i최신연도 To i최초연도 Step -1
                 ' The inner query reads the per-year table 자료 & cYY(iX), newest date first.
                 GROUPIN = "select 일련번호, 거래처코드,품명,제조사,규격," & _
                                 "분류코드,특수처리.Price매입,특수처리.Price출하,특수처리.할인율, " & _
@@ -143,7 +143,7 @@ Partial Public Class frm최근거래가격표
                 GROUPIN = "select top " & (표시건수 - myDt.Rows.Count) & " * from (" & GROUPIN
                 GROUPIN = GROUPIN & ") tblzz " & 포스매입SQL문2 & 포스매입SQL문 & " order by 일련번호 desc"
                 ' On a query error, the connection is closed, the cursor restored and the message
-                ' shown. Load then exits, so rud is not set and rvc is not called.
+                ' shown. Load then exits, so is로드완료 is not set and rvc is not called.
                 Try
                     myADP = New OleDbDataAdapter(GROUPIN, myConn)
                     myADP.Fill(myDt)
@@ -165,24 +165,24 @@ Partial Public Class frm최근거래가격표
                 iY = iX
                 ' pos maps the names declared in FP정의 to column indexes. The 제조연월 column receives
                 ' 일련번호.
-                FpS매입.Cells(iY, ruf.pos("거래처코드", True, True)).Text = KSTR2(myDR("거래처코드"), 0)
-                FpS매입.Cells(iY, ruf.pos("제조연월", True, True)).Text = myDR("일련번호")
-                FpS매입.Cells(iY, ruf.pos("품명규격", True, True)).Text = NullToStr(myDR("분류코드")) & " " & NullToStr(myDR("품명")).Trim & " " & NullToStr(myDR("규격")).Trim & " "
+                FpS매입.Cells(iY, fpu매입.pos("거래처코드", True, True)).Text = KSTR2(myDR("거래처코드"), 0)
+                FpS매입.Cells(iY, fpu매입.pos("제조연월", True, True)).Text = myDR("일련번호")
+                FpS매입.Cells(iY, fpu매입.pos("품명규격", True, True)).Text = NullToStr(myDR("분류코드")) & " " & NullToStr(myDR("품명")).Trim & " " & NullToStr(myDR("규격")).Trim & " "
                 ' When 기간개념 is 1 and the purchase remark is not blank, the remark is placed after
                 ' a leading space and before 일련번호. Otherwise the column shows 일련번호 alone.
                 If cfg숫자("기간개념", "전산", "") = 1 AndAlso NullToStr(myDR("비고매입")).TrimEnd.Length > 0 Then
-                    FpS매입.Cells(iY, ruf.pos("비고", True, True)).Text = " " & NullToStr(myDR("비고매입")) & "" & myDR("일련번호")
+                    FpS매입.Cells(iY, fpu매입.pos("비고", True, True)).Text = " " & NullToStr(myDR("비고매입")) & "" & myDR("일련번호")
                 Else
-                    FpS매입.Cells(iY, ruf.pos("비고", True, True)).Text = myDR("일련번호")
+                    FpS매입.Cells(iY, fpu매입.pos("비고", True, True)).Text = myDR("일련번호")
                 End If
 
                 ' TRA formats each value with the picture string from config, the same one FP정의
                 ' assigns to the column.
-                FpS매입.Cells(iY, ruf.pos("출하단가", True, True)).Text = TRA(myDR("Price출하"), config.xxPICEA, "0", -1, -1)
-                FpS매입.Cells(iY, ruf.pos("매입단가", True, True)).Text = TRA(myDR("Price매입"), config.xxPICPR, "0", -1, -1)
-                FpS매입.Cells(iY, ruf.pos("할인율", True, True)).Text = TRA(myDR("할인율"), config.xxPICGUM, "0", -1, -1)
-                FpS매입.Cells(iY, ruf.pos("매입수량", True, True)).Text = TRA(myDR("할인율"), config.xxPICGUM, "0", -1, -1)
-                FpS매입.Cells(iY, ruf.pos(config.SaName("매입처"), True, True)).Text = NullToStr(myDR("제조사"))
+                FpS매입.Cells(iY, fpu매입.pos("출하단가", True, True)).Text = TRA(myDR("Price출하"), config.xxPICEA, "0", -1, -1)
+                FpS매입.Cells(iY, fpu매입.pos("매입단가", True, True)).Text = TRA(myDR("Price매입"), config.xxPICPR, "0", -1, -1)
+                FpS매입.Cells(iY, fpu매입.pos("할인율", True, True)).Text = TRA(myDR("할인율"), config.xxPICGUM, "0", -1, -1)
+                FpS매입.Cells(iY, fpu매입.pos("매입수량", True, True)).Text = TRA(myDR("할인율"), config.xxPICGUM, "0", -1, -1)
+                FpS매입.Cells(iY, fpu매입.pos(config.SaName("매입처"), True, True)).Text = NullToStr(myDR("제조사"))
             Next
             ' The first cell is activated and selected only when there are rows, because an empty
             ' sheet has no cell 0,0.
@@ -192,7 +192,7 @@ Partial Public Class frm최근거래가격표
             End If
         End If
         '///////////////////////////////////////////////////////////////////////
-        rud = True
+        is로드완료 = True
         ' Once the purchase part has finished, Load hands its own sender and arguments on to frm최근거래가격표_Activated.
         frm최근거래가격표_Activated(sender, e)
     End Sub
@@ -204,8 +204,8 @@ Partial Public Class frm최근거래가격표
     Private Sub F폼조정()
         Dim 칼럼묶음, X As String, i As Integer, CW As Integer
         '/////////////////////////////////////////////////////////////////////////
-        rub = cfgRead(rua, rtz, "")
-        If rub.Trim = "" Then rub = rtz
+        rub = cfgRead(rua, s기본화면설정, "")
+        If rub.Trim = "" Then rub = s기본화면설정
         ' In POS mode the stored geometry in the first 18 characters is ignored.
         If Me.is포스 Then
             Me.Size = New System.Drawing.Size(800, 500)
@@ -254,8 +254,8 @@ Partial Public Class frm최근거래가격표
     Public Sub F처리옵션()
         Dim 칼럼묶음, X As String
         '/////////////////////////////////////////////////////////////////////////
-        rub = cfgRead(rua, rtz, "")
-        If rub.Trim = "" Then rub = rtz
+        rub = cfgRead(rua, s기본화면설정, "")
+        If rub.Trim = "" Then rub = s기본화면설정
         ruc = SUBS(rub, 19, 10000000)
         칼럼묶음 = SUBS(ruc, 4, 10000000)
         칼럼묶음 = SUBS(칼럼묶음, FpS.Columns.Count * 3 + 1, 10000000)
@@ -284,8 +284,8 @@ Partial Public Class frm최근거래가격표
                {config.SaName("매입처"), "", ""}}
         rue.spEXTEND = New String(-1, -1) {}
         rue.fp정의(False, True)
-        ruf = New fp유틸(Fp매입)
-        ruf.spFIELD = New String(,) { _
+        fpu매입 = New fp유틸(Fp매입)
+        fpu매입.spFIELD = New String(,) { _
                {"거래처코드", "", ""}, _
                {"제조연월", "", ""}, _
                {"품명규격", "", ""}, _
@@ -295,8 +295,8 @@ Partial Public Class frm최근거래가격표
                 {"할인율", config.xxPICGUM, ""}, _
                 {"매입수량", config.xxPICGUM, ""}, _
                {config.SaName("매입처"), "", ""}}
-        ruf.spEXTEND = New String(-1, -1) {}
-        ruf.fp정의(False, True)
+        fpu매입.spEXTEND = New String(-1, -1) {}
+        fpu매입.fp정의(False, True)
 
         ' Both grids start empty; rows are added only by Load.
         FpS.RowCount = 0 : FpS매입.RowCount = 0

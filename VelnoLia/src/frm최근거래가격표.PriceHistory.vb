@@ -13,12 +13,12 @@ Partial Public Class frm최근거래가격표
     ''' Reset to False at the start of each F최근거래내역읽기 call. Set to True only when the loop ends early,
     ''' either because a price was found or because the row limit was reached.
     ''' </summary>
-    Private rtu As Boolean
+    Private is조기종료 As Boolean
 
 
     ''' <summary>
-    ''' Runs after F최근거래내역읽기 and appends rows below the price history already on the sheet. For most rug
-    ''' values it writes one row holding a caption in TXT and ret_price. For rug 13 it writes one
+    ''' Runs after F최근거래내역읽기 and appends rows below the price history already on the sheet. For most i단가처리법
+    ''' values it writes one row holding a caption in TXT and ret_price. For i단가처리법 13 it writes one
     ''' row per location that holds stock. It always returns True.
     ''' </summary>
     Private Function rur(ByVal cn As OleDbConnection) As Boolean
@@ -27,7 +27,7 @@ Partial Public Class frm최근거래가격표
 
         ' Most cases build the caption from a fixed prefix, optionally followed by a config value,
         ' and then a number read through util.cfg숫자 and formatted by util.TRA.
-        Select Case rug
+        Select Case i단가처리법
             Case 2
                 TXT = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1515530) & config.cfgFPHANG1 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1515536) & util.TRA(util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1515546), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1515574), ""), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1515580), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1515592), -1, -1)
             Case 3
@@ -113,7 +113,7 @@ Partial Public Class frm최근거래가격표
 
         ' Case 13 has already written its own rows in the loop above, so the single summary row is
         ' skipped for it.
-        If rug <> 13 Then
+        If i단가처리법 <> 13 Then
             FpS.RowCount += 1
             cur_row = FpS.RowCount - 1
             FpS.Cells(cur_row, rue.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517126), True, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517134)
@@ -130,21 +130,21 @@ Partial Public Class frm최근거래가격표
     ''' <summary>
     ''' Builds one query over the voucher tables for the year range, reads it into a DataTable and
     ''' walks the rows newest-first in the order the query returns. In lookup mode it only sets
-    ''' ret_price and rts. In listing mode it also fills the sheet. It always returns True; rtu
+    ''' ret_price and rts. In listing mode it also fills the sheet. It always returns True; is조기종료
     ''' tells the caller whether the loop stopped early.
     ''' </summary>
     Private Function F최근거래내역읽기(ByVal cn As OleDbConnection) As Boolean
 
-        rtu = False
+        is조기종료 = False
 
-        rtw = util.CTOD(mDate).Year
-        ' Example: if the year is Y and config.cfgPRICE_YEAR is 3, rtx becomes Y-2, so the three
-        ' years Y-2, Y-1 and Y are searched. When the setting is 0 or less, rtx keeps its earlier
+        i최신연도 = util.CTOD(mDate).Year
+        ' Example: if the year is Y and config.cfgPRICE_YEAR is 3, i최초연도 becomes Y-2, so the three
+        ' years Y-2, Y-1 and Y are searched. When the setting is 0 or less, i최초연도 keeps its earlier
         ' value (0 on the first call).
-        If config.cfgPRICE_YEAR > 0 Then rtx = rtw - config.cfgPRICE_YEAR + 1
+        If config.cfgPRICE_YEAR > 0 Then i최초연도 = i최신연도 - config.cfgPRICE_YEAR + 1
         ' Clamps the range so it never starts before config.svSTARTYEAR. With the setting at 0 or
-        ' less and rtx still 0, the search therefore runs from config.svSTARTYEAR.
-        If rtx < config.svSTARTYEAR Then rtx = config.svSTARTYEAR
+        ' less and i최초연도 still 0, the search therefore runs from config.svSTARTYEAR.
+        If i최초연도 < config.svSTARTYEAR Then i최초연도 = config.svSTARTYEAR
 
         Dim TMP3 As Integer = mSa
 
@@ -155,13 +155,13 @@ Partial Public Class frm최근거래가격표
         ' clause is added after the union.
         If config.XDB = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517174) Then
             TMP25 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517188)
-            TMP25 = util.UNION_ALL_전표(rtw, rtx, TMP25, -1)
+            TMP25 = util.UNION_ALL_전표(i최신연도, i최초연도, TMP25, -1)
             ' ITEMCODE and TMP3 are Integers, so they are written into the SQL as plain decimal
             ' digits.
             TMP25 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517228) & TMP25 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517262) & ITEMCODE & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517314) & TMP3 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517334)
         Else
             TMP25 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517390) & ITEMCODE & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517462) & TMP3 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517482)
-            TMP25 = util.UNION_ALL_전표(rtw, rtx, TMP25, -1) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517538)
+            TMP25 = util.UNION_ALL_전표(i최신연도, i최초연도, TMP25, -1) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1517538)
         End If
 
         Dim dt As DataTable = Nothing
@@ -191,7 +191,7 @@ Partial Public Class frm최근거래가격표
             ' Lookup mode: the first row with a nonzero price ends the search, so rows with a zero
             ' price are passed over.
             If is메뉴창띄우기 = False And ret_price <> 0 Then
-                rtu = True : Exit For
+                is조기종료 = True : Exit For
             End If
 
             If is메뉴창띄우기 Then
@@ -225,7 +225,7 @@ Partial Public Class frm최근거래가격표
                 ' this call. Example: with config.cfgFJUNINP16 set to 10, the loop stops once the
                 ' sheet holds 10 rows. With a value of 1 or less, it stops after the first listed
                 ' row.
-                If FpS.RowCount >= config.cfgFJUNINP16 Or config.cfgFJUNINP16 <= 1 Then rtu = True : Exit For
+                If FpS.RowCount >= config.cfgFJUNINP16 Or config.cfgFJUNINP16 <= 1 Then is조기종료 = True : Exit For
             End If
 
         Next

@@ -3,10 +3,10 @@ Partial Public Class frm최근거래가격표
 
 #Region "단가찾기"
     ''' <summary>
-    ''' Works out ret_price for ITEMCODE by the rule number in rug, reading the item through cn2 and
+    ''' Works out ret_price for ITEMCODE by the rule number in i단가처리법, reading the item through cn2 and
     ''' the customer from CUST, or from DAECHE on the matching document kinds. It may also set
     ''' ret_bigo. It returns False only under rule 15 when both CUST and DAECHE are zero. Rules 8
-    ''' and 23, and any rug outside 1 to 26, leave ret_price as the caller set it and still return
+    ''' and 23, and any i단가처리법 outside 1 to 26, leave ret_price as the caller set it and still return
     ''' True.
     ''' </summary>
     Private Function F출고단가(ByVal cn2 As System.Data.OleDb.OleDbConnection) As Boolean
@@ -18,9 +18,9 @@ Partial Public Class frm최근거래가격표
 
         ' Rules 1-4, 11-12 and 16-20 share one formula: a per-rule price tier column is read into
         ' buf_rv_price2, then marked up by ruk percent.
-        Select Case rug
+        Select Case i단가처리법
             Case 1 To 4, 11 To 12, 16 To 20
-                Select Case rug
+                Select Case i단가처리법
                     Case 1
                         buf_rv_price2 = CDec(ItemUT.ItemReadFast(cn2, "C1출고단가", ITEMCODE, False, False))
                     Case 2
