@@ -4,17 +4,17 @@ Imports FarPoint.Win.Spread
 Partial Public Class frm거래표_팩스
     Inherits System.Windows.Forms.Form
 
-    Private rek As Boolean
+    Private is라인48 As Boolean
     Private rel As SheetView
     Private [rem] As FarPoint.Win.Spread.CellType.TextCellType
 
     ''' <summary>
-    ''' pSheet holds the statements to send (rel), p라인48 picks the 48-line layout (rek).
+    ''' pSheet holds the statements to send (rel), p라인48 picks the 48-line layout (is라인48).
     ''' </summary>
     Public Sub New(ByVal pSheet As SheetView, ByVal p라인48 As Boolean)
         Me.New()
         rel = pSheet
-        rek = p라인48
+        is라인48 = p라인48
     End Sub
 
     ''' <summary>
@@ -43,14 +43,14 @@ Partial Public Class frm거래표_팩스
     End Sub
 
     ''' <summary>
-    ''' Picks the 48-line layout when rek is True and the 15-line one otherwise, prepares it with
+    ''' Picks the 48-line layout when is라인48 is True and the 15-line one otherwise, prepares it with
     ''' F인쇄설정, then passes it with the rel sheet to a C팩스거래표 document and prints. Nothing happens
     ''' while m.d거래표팩스인쇄거부 is set.
     ''' </summary>
     Public Sub F거래인쇄()
 
                 If m.d거래표팩스인쇄거부 Then Exit Sub
-                If rek Then
+                If is라인48 Then
                     F인쇄설정(Fp거래팩스48)
                 Else
                     F인쇄설정(Fp거래팩스15)
@@ -62,14 +62,14 @@ Partial Public Class frm거래표_팩스
                 Dim prt거래표 As New C팩스거래표
                 prt거래표.f = fDB
                 prt거래표.FpS = rel
-                ' The same rek flag chooses both the layout spread and 라인48, so the document's
+                ' The same is라인48 flag chooses both the layout spread and 라인48, so the document's
                 ' line count matches the layout it draws.
-                If rek Then
+                If is라인48 Then
                     prt거래표.Fp거래표양식 = Fp거래팩스48
                 Else
                     prt거래표.Fp거래표양식 = Fp거래팩스15
                 End If
-                prt거래표.라인48 = rek
+                prt거래표.라인48 = is라인48
                 prt거래표.is확인인쇄 = is확인인쇄
                 prt거래표.p지점이동공급자 = p지점이동공급자
                 ' Any exception from printer setup, the settings writes or printing is shown in a
