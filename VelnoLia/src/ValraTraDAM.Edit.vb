@@ -6,8 +6,8 @@ Imports FarPoint.Win.Spread.CellType
 Partial Public Class ValraTraDAM
     Inherits System.Windows.Forms.Form
 
-    Private acya As Integer
-    Private acyc As ArrayList
+    Private i항목번호 As Integer
+    Private al항목번호 As ArrayList
 
     Private Sub bt항목추가_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt항목추가.Click '명함추가
         If cZZZZZ.dZbwI("13400") = False Then : Exit Sub
@@ -16,8 +16,8 @@ Partial Public Class ValraTraDAM
         Dim groupi As New MemberGtNew("CHAIN_LINK", 0)
         ' DbAppend returns the new entry number; zero or less means nothing was added, so the
         ' handler stops before touching the database.
-        acya = groupi.DbAppend("")
-        If acya <= 0 Then : Exit Sub
+        i항목번호 = groupi.DbAppend("")
+        If i항목번호 <= 0 Then : Exit Sub
         End If
 
         Dim ocmm As OleDbCommand
@@ -27,11 +27,11 @@ Partial Public Class ValraTraDAM
         ocmm.CommandText = "Update CHAIN_LINK Set 거래처번호 = ?, 거래처명 = ?, 항목번호 = ?"
         ocmm.Parameters.AddWithValue("@거래처번호", dt거래처.Rows(0).Item("거래처번호"))
         ocmm.Parameters.AddWithValue("@거래처명", dt거래처.Rows(0).Item("거래처명"))
-        ocmm.Parameters.AddWithValue("@항목번호", acya)
+        ocmm.Parameters.AddWithValue("@항목번호", i항목번호)
         ocmm.ExecuteNonQuery()
         ocnt.Close()
 
-        groupi = New MemberGtNew("CHAIN_CUST", acya)
+        groupi = New MemberGtNew("CHAIN_CUST", i항목번호)
         ' This reads dt거래처.Rows(0), so dt거래처 must hold at least one row before this button is
         ' used.
         groupi.CHAIN_CUST항목추가 = CInt(dt거래처.Rows(0).Item("항목번호"))
@@ -45,7 +45,7 @@ Partial Public Class ValraTraDAM
             ' with p추가취소 set.
             Dim ogrp As New XBROW
             ogrp.p추가취소 = True
-            Dim bgrp As Boolean = ogrp.F명함삭제(acya)
+            Dim bgrp As Boolean = ogrp.F명함삭제(i항목번호)
         End If
 
 
@@ -61,18 +61,18 @@ Partial Public Class ValraTraDAM
         If fpS.RowCount = 0 Then
             Exit Sub
         End If
-        ' Entries start at grid row 9, so active row 11 maps to acyc item 2; rows before 9 or past
+        ' Entries start at grid row 9, so active row 11 maps to al항목번호 item 2; rows before 9 or past
         ' the end of the list are rejected.
-        If 변경행 - 9 < 0 Or 변경행 - 9 > acyc.Count - 1 Then
+        If 변경행 - 9 < 0 Or 변경행 - 9 > al항목번호.Count - 1 Then
             MsgBox("입력항목이 존재하지 않습니다")
             Exit Sub
         End If
-        ' An entry number of zero in acyc is treated as no entry.
-        acya = CInt(acyc.Item(변경행 - 9))
-        If acya = 0 Then : MsgBox("입력항목이 존재하지 않습니다") : Exit Sub
+        ' An entry number of zero in al항목번호 is treated as no entry.
+        i항목번호 = CInt(al항목번호.Item(변경행 - 9))
+        If i항목번호 = 0 Then : MsgBox("입력항목이 존재하지 않습니다") : Exit Sub
         End If
 
-        Dim groupi As New MemberGtNew("CHAIN_LINK", acya)
+        Dim groupi As New MemberGtNew("CHAIN_LINK", i항목번호)
         groupi.MinimizeBox = False
         groupi.ShowDialog()
         If groupi.DialogResult = Windows.Forms.DialogResult.OK Then
@@ -92,19 +92,19 @@ Partial Public Class ValraTraDAM
         If fpS.RowCount = 0 Then
             Exit Sub
         End If
-        If 변경행 - 9 < 0 Or 변경행 - 9 > acyc.Count - 1 Then
+        If 변경행 - 9 < 0 Or 변경행 - 9 > al항목번호.Count - 1 Then
             MsgBox("입력항목이 존재하지 않습니다")
             Exit Sub
         End If
-        acya = CInt(acyc.Item(변경행 - 9))
-        If acya = 0 Then : MsgBox("입력항목이 존재하지 않습니다") : Exit Sub
+        i항목번호 = CInt(al항목번호.Item(변경행 - 9))
+        If i항목번호 = 0 Then : MsgBox("입력항목이 존재하지 않습니다") : Exit Sub
         End If
 
 
         Dim ogrp As New XBROW   '삭제
         ' Column 6 of the active row supplies the entry name used by the delete.
         ogrp.Now항목명 = CStr(fpS.Cells(변경행, 6).Value)
-        Dim bgrp As Boolean = ogrp.F명함삭제(acya)
+        Dim bgrp As Boolean = ogrp.F명함삭제(i항목번호)
 
         ' The list is refreshed only when the delete reports success.
         If bgrp = True Then : DB불러오기()
