@@ -6,7 +6,7 @@ Partial Public Class 대용라벨_단가표
     ''' Set in Form_Load to pick the grid; bt확인_Click reads the Fp대용 sheet when True and the Fp신양
     ''' sheet when False.
     ''' </summary>
-    Private awev As Boolean
+    Private is대용선택 As Boolean
 
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim IsTtt As Boolean
@@ -20,14 +20,14 @@ Partial Public Class 대용라벨_단가표
         If svCOMPNO = 병원코드 And svCOMPANY = 병원치과명 Then IsTtt = True
 
         If IsTtt Then
-            awev = True
+            is대용선택 = True
             Fp대용.Visible = True
             Fp대용S.Visible = True
             Fp신양.Visible = False
             Fp신양S.Visible = False
             Exit Sub
         Else
-            awev = False
+            is대용선택 = False
             Fp대용.Visible = False
             Fp대용S.Visible = False
             Fp신양.Visible = True
@@ -39,7 +39,7 @@ Partial Public Class 대용라벨_단가표
         Dim Swid, SRow As Integer
         Dim colorx As System.Drawing.Color
 
-        If awev Then
+        If is대용선택 Then
             SRow = Fp대용S.ActiveRowIndex
             Swid = Fp대용S.ActiveColumnIndex
             ' Only non-blank cells get the color check, so a blank active cell goes straight to
