@@ -107,7 +107,7 @@ Partial Public Class XORDER
 
     End Sub
 
-    Private Sub auvf(ByVal row As Integer)
+    Private Sub F행색칠(ByVal row As Integer)
 
         ' Both 대출금 and 미수금 must be nonzero; for example 5 and 0 leaves the row uncoloured.
         If drVAL(fpS.Cells(row, auua.pos("대출금", True, True)).Text, True) <> 0 And drVAL(fpS.Cells(row, auua.pos("미수금", True, True)).Text, True) <> 0 Then

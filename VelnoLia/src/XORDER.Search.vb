@@ -52,7 +52,7 @@ Partial Public Class XORDER
             End If
         End With
         ' Runs only after every cell of the row has been filled.
-        auvf(nRow)
+        F행색칠(nRow)
     End Sub
     ''' <summary>
     ''' Searches from just below the active row, so pressing search again moves on to the next
