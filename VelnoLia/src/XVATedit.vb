@@ -172,7 +172,7 @@ Partial Public Class XVATedit
 
         ' avtt is loaded from avtu for the first sheet and from avtv for the second, so after
         ' these lines it holds avtv.
-        avvo()
+        격자선색상초기화()
         avtt = avtu
         격자선색상설정(Fp수정1S, avtt)
         avtt = avtv
@@ -225,7 +225,7 @@ Partial Public Class XVATedit
     ''' <summary>
     ''' Grid line colours of the two sheets: red like the sheets' text.
     ''' </summary>
-    Private Sub avvo()
+    Private Sub 격자선색상초기화()
         avtu = System.Drawing.Color.Red
         avtv = System.Drawing.Color.Red
     End Sub
