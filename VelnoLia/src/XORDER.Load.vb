@@ -12,10 +12,10 @@ Partial Public Class XORDER
     Private autm As String
     Private autn As String
     ''' <summary>
-    ''' autv becomes True only after the first F주문목록읽기 call in Load, immediately before bt검색_Click runs, so
+    ''' is로드완료 becomes True only after the first F주문목록읽기 call in Load, immediately before bt검색_Click runs, so
     ''' it stays False during that first listing.
     ''' </summary>
-    Private autv As Boolean
+    Private is로드완료 As Boolean
 
     ''' <summary>
     ''' autz drives the FpGTIT grid and auua drives the fp grid. Each receives a field layout, then
@@ -176,12 +176,12 @@ Partial Public Class XORDER
 
 
         ' The required order is to select a sort entry, restore the saved layout (F화면설정읽기: it may pick
-        ' another sort entry, the dates and the options F주문목록읽기 lists by), list with F주문목록읽기, raise autv,
+        ' another sort entry, the dates and the options F주문목록읽기 lists by), list with F주문목록읽기, raise is로드완료,
         ' and then run bt검색_Click with the Load arguments.
         Me.cb정렬.SelectedIndex = 0
         Me.F화면설정읽기()
         Me.F주문목록읽기()
-        Me.autv = True
+        Me.is로드완료 = True
         Me.bt검색_Click(sender, e)
         Me.bt인쇄.Text = CustomStr(27594) & Me.autm & CustomStr(27606)
 

@@ -355,9 +355,9 @@ Partial Public Class XORDER
         End Try
     End Sub
     Private Sub cb온라인수주_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb온라인수주.SelectedIndexChanged
-        ' The handler does nothing unless autv is True; otherwise it calls F주문목록읽기 and then F주문내역읽기 with
+        ' The handler does nothing unless is로드완료 is True; otherwise it calls F주문목록읽기 and then F주문내역읽기 with
         ' an empty string, in that order.
-        If Not autv Then Exit Sub
+        If Not is로드완료 Then Exit Sub
         F주문목록읽기()
         F주문내역읽기("")
     End Sub

@@ -3,7 +3,7 @@ Partial Public Class XORDER
 
     ''' <summary>
     ''' is검색실패 is set to True after a search finds nothing, so the next search restarts from row 0.
-    ''' autv must be True before a change of sort choice re-sorts the grid.
+    ''' is로드완료 must be True before a change of sort choice re-sorts the grid.
     ''' </summary>
     Private is검색실패 As Boolean
 
@@ -182,8 +182,8 @@ Partial Public Class XORDER
     Private Sub cb정렬_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb정렬.SelectedIndexChanged
         Dim nRow As Integer
         Dim strsort() As FarPoint.Win.Spread.SortInfo
-        ' Changes of sort choice are ignored until autv is True.
-        If autv = False Then Exit Sub
+        ' Changes of sort choice are ignored until is로드완료 is True.
+        If is로드완료 = False Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         ReDim strsort(2)
         Select Case cb정렬.SelectedIndex
