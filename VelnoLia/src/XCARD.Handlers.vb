@@ -254,11 +254,11 @@ Partial Public Class XCARD
 
     ''' <summary>
     ''' When 승인 is selected, only the approval date and time inputs are enabled; when 승인취소 or 환불 is
-    ''' selected, only the cancellation date and time inputs are. It does nothing while atpc is
+    ''' selected, only the cancellation date and time inputs are. It does nothing while is정렬허용 is
     ''' False or the save button is disabled.
     ''' </summary>
     Private Sub rd승인_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd승인.CheckedChanged, rd승인취소.CheckedChanged, rd환불.CheckedChanged
-        If atpc = False Or bt저장.Enabled = False Then Exit Sub
+        If is정렬허용 = False Or bt저장.Enabled = False Then Exit Sub
 
         bt승인일시.Enabled = rd승인.Checked
         Me.dt승인일.Enabled = rd승인.Checked
@@ -323,7 +323,7 @@ Partial Public Class XCARD
     ''' </summary>
     Private Sub rd매입_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd매입.CheckedChanged, rd매출.CheckedChanged
 
-        If atpc = False Then Exit Sub
+        If is정렬허용 = False Then Exit Sub
 
         If Me.rd매출.Checked = True Then
             rd신용카드.Visible = True
@@ -342,11 +342,11 @@ Partial Public Class XCARD
 
     ''' <summary>
     ''' Any change of the all, sales-only or purchases-only filter reloads the list through F카드목록읽기 on
-    ''' a fresh connection, unless atpc is False.
+    ''' a fresh connection, unless is정렬허용 is False.
     ''' </summary>
     Private Sub rd전체보기_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd전체보기.CheckedChanged, rd매출만.CheckedChanged, rd매입만.CheckedChanged
 
-        If atpc = False Then Exit Sub
+        If is정렬허용 = False Then Exit Sub
 
         Dim Conn As OleDb.OleDbConnection
         Conn = New OleDb.OleDbConnection(ConnStr)

@@ -10,7 +10,7 @@ Partial Public Class XCARD
 	''' Checked by the close/query button handler. When True, a click that resets the controls
 	''' then closes the form immediately.
 	''' </summary>
-	Dim atoo As Boolean
+	Dim is바로닫기 As Boolean
 	Dim atoq As Integer
 	Dim atos As String
 	''' <summary>
@@ -26,7 +26,7 @@ Partial Public Class XCARD
     ''' <summary>
     ''' While False, changing the sort combo does nothing.
     ''' </summary>
-    Dim atpc As Boolean
+    Dim is정렬허용 As Boolean
     ''' <summary>
     ''' Passed to G_EDIT and then set True, so only the first partner pick passes its initial value.
     ''' </summary>
@@ -274,7 +274,7 @@ Partial Public Class XCARD
             Call 승인버튼색설정()
             bt종료.Text = "종료"
             fp.Enabled = True
-            If atoo Then
+            If is바로닫기 Then
                 Me.Close()
                 Return
             End If
@@ -286,7 +286,7 @@ Partial Public Class XCARD
     Private Sub cb정렬_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cb정렬.SelectedIndexChanged
         ' Remembers the active row's diXCODE, sorts all rows by the chosen column and then diBSTR,
         ' both ascending, and reselects the first row with that code.
-        If atpc = False Then Exit Sub
+        If is정렬허용 = False Then Exit Sub
         If cb정렬.SelectedIndex < 0 Then Exit Sub
         Dim s검색 As String = ""
         If fpS.RowCount > 0 Then
