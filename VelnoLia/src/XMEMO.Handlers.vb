@@ -120,7 +120,7 @@ Partial Public Class XMEMO
 
 
     Private Sub bt대화창_Click(ByVal a As Object, ByVal b As EventArgs) Handles bt대화창.Click
-        If atwj Then
+        If is개인메모선택 Then
             MsgBox("집중 모드 입력 및 팝업창이 활성화 된 상태입니다." & Chr(13) & Chr(13) & _
                     "작성된 사항이 있으면 우선 등록후에," & Chr(13) & Chr(13) & _
                     "대화중인 내용에 덧글(대화)을 다시 요청하시기 바랍니다.")

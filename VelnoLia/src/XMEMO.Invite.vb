@@ -281,11 +281,11 @@ Partial Public Class XMEMO
     End Function
 
     ''' <summary>
-    ''' atwj is set before the empty check, so the context menu knows its source grid even when that
+    ''' is개인메모선택 is set before the empty check, so the context menu knows its source grid even when that
     ''' grid is empty. A right-click makes the row active because ContextMenuStrip1_Opening reads ActiveRowIndex.
     ''' </summary>
     Private Sub Fp개인메모_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp개인메모.CellClick
-        atwj = True
+        is개인메모선택 = True
         If Fps개인메모.RowCount = 0 Then Exit Sub
         Dim ir As Integer = e.Row
 
@@ -297,10 +297,10 @@ Partial Public Class XMEMO
     End Sub
 
     ''' <summary>
-    ''' This is the conversation-grid twin of Fp개인메모_CellClick; clearing atwj points the context menu at fps대화.
+    ''' This is the conversation-grid twin of Fp개인메모_CellClick; clearing is개인메모선택 points the context menu at fps대화.
     ''' </summary>
     Private Sub fp대화_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles fp대화.CellClick
-        atwj = False
+        is개인메모선택 = False
         If fps대화.RowCount = 0 Then Exit Sub
 
         Dim ir As Integer = e.Row
@@ -430,14 +430,14 @@ Partial Public Class XMEMO
     End Sub
 
     ''' <summary>
-    ''' Picks the sheet by atwj and reads its active row's 일련번호 as the xlog_ex autokey. If that
+    ''' Picks the sheet by is개인메모선택 and reads its active row's 일련번호 as the xlog_ex autokey. If that
     ''' row's 아이디 is not the current user, a message is shown and the menu is cancelled. Otherwise
     ''' the four checks are set from characters 1, 65, 85 and 86 of param1; a character "1" means
     ''' checked.
     ''' </summary>
     Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
         Dim fps As FarPoint.Win.Spread.SheetView
-        If atwj Then
+        If is개인메모선택 Then
             fps = Fps개인메모
         Else
             fps = fps대화

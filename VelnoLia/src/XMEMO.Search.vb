@@ -4,7 +4,7 @@ Partial Public Class XMEMO
     ''' <summary>
     ''' Picks the sheet that bt수정_Click edits: True selects Fps개인메모, False selects fps대화.
     ''' </summary>
-    Private atwj As Boolean
+    Private is개인메모선택 As Boolean
 
     ''' <summary>
     ''' Fills the shared list xMEMOS개인팝업대상 with the current user's flagged memo numbers in ascending
@@ -340,7 +340,7 @@ Partial Public Class XMEMO
         Dim fps_Chk As FarPoint.Win.Spread.SheetView
 
         '20180619 노트 #789 보완
-        If atwj = True Then 'Fps개인메모 체크 ture 이면
+        If is개인메모선택 = True Then 'Fps개인메모 체크 ture 이면
             fps_Chk = Fps개인메모
         Else 'fps대화 체크시
             fps_Chk = fps대화
