@@ -75,10 +75,10 @@ Partial Public Class frm최근거래가격표
     End Function
 
     ''' <summary>
-    ''' rty holds the current row's transaction type. i단가처리법 and ruh are only compared in F최종단가선택: i단가처리법 = 8
+    ''' i거래유형 holds the current row's transaction type. i단가처리법 and ruh are only compared in F최종단가선택: i단가처리법 = 8
     ''' enables the fallbacks, and ruh picks which one runs.
     ''' </summary>
-    Private rty As Integer
+    Private i거래유형 As Integer
     ''' <summary>
     ''' Scans the aggregated rows in PRT order and takes the first row whose type fits KIND under
     ''' the configured rules. It then applies the price-grade and standard-price fallbacks and
@@ -97,51 +97,51 @@ Partial Public Class frm최근거래가격표
             dt.DefaultView.Sort = "PRT" : dt.DefaultView.RowFilter = "품명코드 = " & ITEMCODE
         End If
         For i = 0 To dt.DefaultView.Count - 1 Step 1
-            drv = dt.DefaultView.Item(i) : rty = CInt(drv("거래순번"))
-            If rty = 22 Or rty = 23 Then
+            drv = dt.DefaultView.Item(i) : i거래유형 = CInt(drv("거래순번"))
+            If i거래유형 = 22 Or i거래유형 = 23 Then
                 iQty = CInt(NullToNum(drv("수량")))
             Else
                 iQty = CInt(NullToNum(drv("수량")))
             End If
             bMatch = False
             ' Each rule below can only set bMatch, never clear it. A row counts when KIND and its
-            ' type rty fall in the same group for the active settings.
-            If (KIND = 19) And (rty = 19) And (cfgFJUNINP10 = 2) Then bMatch = True
-            If ASCAN(New Integer() {17, 18}, KIND) > -1 And ASCAN(New Integer() {17, 18}, rty) > -1 And cfgPRIC_MT_JI = 7 Then bMatch = True
-            If ASCAN(New Integer() {26}, KIND) > -1 And ASCAN(New Integer() {26}, rty) > -1 And cfgPRIC_MT_JI = 7 Then bMatch = True
-            If ASCAN(New Integer() {17, 18, 19}, KIND) > -1 And ASCAN(New Integer() {17, 18, 19}, rty) > -1 And cfgFJUNINP10 <= 1 Then bMatch = True
+            ' type i거래유형 fall in the same group for the active settings.
+            If (KIND = 19) And (i거래유형 = 19) And (cfgFJUNINP10 = 2) Then bMatch = True
+            If ASCAN(New Integer() {17, 18}, KIND) > -1 And ASCAN(New Integer() {17, 18}, i거래유형) > -1 And cfgPRIC_MT_JI = 7 Then bMatch = True
+            If ASCAN(New Integer() {26}, KIND) > -1 And ASCAN(New Integer() {26}, i거래유형) > -1 And cfgPRIC_MT_JI = 7 Then bMatch = True
+            If ASCAN(New Integer() {17, 18, 19}, KIND) > -1 And ASCAN(New Integer() {17, 18, 19}, i거래유형) > -1 And cfgFJUNINP10 <= 1 Then bMatch = True
             If cfgFWORK = 38 Then
                 If ASCAN(New Integer() {2, 4, 13}, KIND) > -1 Then bMatch = True : GoTo EndIf1
             End If
             ' When this setting is 1, the sales group 2, 4, 15, 16, 23 also accepts type 14 rows.
             ' Without it, type 13 joins that group instead.
             If cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 Then
-                If ASCAN(New Integer() {2, 4, 15, 16, 23}, KIND) > -1 And ASCAN(New Integer() {2, 4, 15, 16, 23}, rty) > -1 Then
+                If ASCAN(New Integer() {2, 4, 15, 16, 23}, KIND) > -1 And ASCAN(New Integer() {2, 4, 15, 16, 23}, i거래유형) > -1 Then
                     bMatch = True : GoTo EndIf1
                 Else
                     If cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 Then
                         If ASCAN(New Integer() {2, 4, 15, 16, 23}, KIND) > -1 Then
-                            If ASCAN(New Integer() {2, 4, 14, 15, 16, 23}, rty) > -1 Then
+                            If ASCAN(New Integer() {2, 4, 14, 15, 16, 23}, i거래유형) > -1 Then
                                 bMatch = True : GoTo EndIf1
                             End If
                         End If
                     End If
-                    If ASCAN(New Integer() {13}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, rty) > -1 Then
+                    If ASCAN(New Integer() {13}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, i거래유형) > -1 Then
                         bMatch = True : GoTo EndIf1
                     End If
                     If cfg숫자("거래처미등록시단가지정가능", "너치나시", "") <> 1 Then GoTo EndIf1
-                    If ASCAN(New Integer() {10, 27}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, rty) > -1 Then
+                    If ASCAN(New Integer() {10, 27}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, i거래유형) > -1 Then
                         bMatch = True : GoTo EndIf1
                     End If
                 End If
             Else
-                If ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, rty) > -1 Then
+                If ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, i거래유형) > -1 Then
                     bMatch = True : GoTo EndIf1
                 Else
-                    If (cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 AndAlso ASCAN(New Integer() {2, 4, 15, 16, 23}, KIND) > -1) And ASCAN(New Integer() {2, 4, 14, 13, 15, 16, 23}, rty) > -1 Then
+                    If (cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 AndAlso ASCAN(New Integer() {2, 4, 15, 16, 23}, KIND) > -1) And ASCAN(New Integer() {2, 4, 14, 13, 15, 16, 23}, i거래유형) > -1 Then
                         bMatch = True
                     ElseIf cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 Then
-                        If ASCAN(New Integer() {10, 27}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, rty) > -1 Then
+                        If ASCAN(New Integer() {10, 27}, KIND) > -1 And ASCAN(New Integer() {2, 4, 13, 15, 16, 23}, i거래유형) > -1 Then
                             bMatch = True
                         End If
                     End If
@@ -152,15 +152,15 @@ Partial Public Class frm최근거래가격표
 EndIf1:
 
             If cfg숫자("거래처미등록시단가지정가능", "너치나시", "") = 1 Then
-                If ASCAN(New Integer() {1, 3, 22, 14}, KIND) > -1 And ASCAN(New Integer() {1, 3, 22, 14}, rty) > -1 Then
+                If ASCAN(New Integer() {1, 3, 22, 14}, KIND) > -1 And ASCAN(New Integer() {1, 3, 22, 14}, i거래유형) > -1 Then
                     bMatch = True
                 Else
-                    If ASCAN(New Integer() {21}, KIND) > -1 And ASCAN(New Integer() {1, 3, 22, 14, 21}, rty) > -1 Then
+                    If ASCAN(New Integer() {21}, KIND) > -1 And ASCAN(New Integer() {1, 3, 22, 14, 21}, i거래유형) > -1 Then
                         bMatch = True
                     End If
                 End If
             Else
-                If ASCAN(New Integer() {1, 3, 22, 14, 21}, KIND) > -1 And ASCAN(New Integer() {1, 3, 22, 14, 21}, rty) > -1 Then
+                If ASCAN(New Integer() {1, 3, 22, 14, 21}, KIND) > -1 And ASCAN(New Integer() {1, 3, 22, 14, 21}, i거래유형) > -1 Then
                     bMatch = True
                 End If
             End If
