@@ -136,7 +136,7 @@ Partial Public Class XVAT
 
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(21056) Then
 
-            avki()
+            F시트셀목록작성()
             avkh(Fp매출, FpS매출, True)
 
             ' The sort list has to be filled before F화면배치적용 runs, because F화면배치적용 applies the saved

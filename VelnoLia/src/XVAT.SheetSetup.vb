@@ -19,7 +19,7 @@ Partial Public Class XVAT
     ''' </summary>
     Private avis As String
     ''' <summary>
-    ''' aviy through avje are the item-row columns (rows 13 to 16) that avki copies into 시트셀목록: item,
+    ''' aviy through avje are the item-row columns (rows 13 to 16) that F시트셀목록작성 copies into 시트셀목록: item,
     ''' spec, quantity, unit price, supply, VAT and remark, where F수정시트채우기 writes them.
     ''' </summary>
     Private aviy As Integer = 2
@@ -35,7 +35,7 @@ Partial Public Class XVAT
     ''' returns false. Otherwise this method appends the fixed cells and then the item and footer
     ''' cells. It only appends, so each extra call adds the same entries again.
     ''' </summary>
-    Private Sub avki()
+    Private Sub F시트셀목록작성()
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21072) Then
             Return
         End If
@@ -233,7 +233,7 @@ Partial Public Class XVAT
     End Sub
 
     ''' <summary>
-    ''' Blanks every cell listed in 시트셀목록, so it clears nothing unless avki has filled the list. It
+    ''' Blanks every cell listed in 시트셀목록, so it clears nothing unless F시트셀목록작성 has filled the list. It
     ''' then resets avhe, avhf and the customer code label and text box.
     ''' </summary>
     Private Sub F시트지우기(ByVal sheet As SheetView)
