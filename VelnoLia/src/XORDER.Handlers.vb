@@ -328,7 +328,7 @@ Partial Public Class XORDER
                     송장번호들.Add(송장)
                 End If
                 ' Counts every checked row, blank or repeated 출고처 included. With three checked
-                ' rows where two share a 출고처, i is 3 but auvo runs twice.
+                ' rows where two share a 출고처, i is 3 but F전표에서다시읽기 runs twice.
                 i = i + 1
             End If
         Next
@@ -349,8 +349,8 @@ Partial Public Class XORDER
         For r = 0 To 출고처들.Count - 1
             출고처 = 출고처들(r).ToString
             Dim 송장번호 As Integer = CInt(송장번호들(r))
-            ' All auvo calls share the one open connection, which is closed only after the loop.
-            auvo(oconn, 출고처, 송장번호)
+            ' All F전표에서다시읽기 calls share the one open connection, which is closed only after the loop.
+            F전표에서다시읽기(oconn, 출고처, 송장번호)
         Next
         oconn.Close()
 

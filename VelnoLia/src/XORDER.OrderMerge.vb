@@ -16,7 +16,7 @@ Partial Public Class XORDER
     ''' target table. The first inserts missing lines or zeroes existing ones, the second merges
     ''' quantities and deletes extra matches, and the third copies prices and amounts.
     ''' </summary>
-    Private Sub auvo(ByVal oleconn As OleDb.OleDbConnection, ByVal sbalsing As String, ByVal sbaldocno As Integer)
+    Private Sub F전표에서다시읽기(ByVal oleconn As OleDb.OleDbConnection, ByVal sbalsing As String, ByVal sbaldocno As Integer)
         ' Set when uuuIfsmsm holds pending changes, so mbm.Update runs only then; it is reset
         ' before the second pass.
         Dim modified As Boolean
