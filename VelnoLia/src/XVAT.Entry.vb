@@ -227,7 +227,7 @@ Partial Public Class XVAT
     Private Sub XVAT_rd과세_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rd과세.CheckedChanged, rd비과세.CheckedChanged, rd면세.CheckedChanged, rd영세.CheckedChanged
 
         ' 면세 and 영세 blank the headings in (9,17) and (12,25), and they clear and lock the tax
-        ' column avjd in rows 13–16. 과세 and 비과세 restore those headings and unlock the column.
+        ' column i세액열 in rows 13–16. 과세 and 비과세 restore those headings and unlock the column.
         If rd면세.Checked Or rd영세.Checked Then
             If rd영세.Checked Then
                 FpS매출.Cells(0, 0).Text = avic & " 영세율 대상거래내역"
@@ -237,16 +237,16 @@ Partial Public Class XVAT
             FpS매출.Cells(9, 17).Text = ""
             FpS매출.Cells(12, 25).Text = ""
             For i As Integer = 13 To 16
-                FpS매출.Cells(i, avjd).Text = ""
-                FpS매출.Cells(i, avjd).Locked = True
+                FpS매출.Cells(i, i세액열).Text = ""
+                FpS매출.Cells(i, i세액열).Locked = True
             Next
         Else
             FpS매출.Cells(0, 0).Text = avic & " 부가가치세 과세거래내역"
             FpS매출.Cells(9, 17).Text = "② 미발행현금매출"
             FpS매출.Cells(12, 25).Text = "⑥ 일반매입분"
             For i As Integer = 13 To 16
-                FpS매출.Cells(i, avjd).Text = ""
-                FpS매출.Cells(i, avjd).Locked = False
+                FpS매출.Cells(i, i세액열).Text = ""
+                FpS매출.Cells(i, i세액열).Locked = False
             Next
 
         End If
@@ -426,19 +426,19 @@ Partial Public Class XVAT
 
             Next
 
-            ' The text chosen for the selected tax type goes to row 13, column aviy. If that text
+            ' The text chosen for the selected tax type goes to row 13, column i품목열. If that text
             ' is empty, it falls back to the first row's dvat.
             If rd과세.Checked Then
-                .Cells(13, aviy).Text = MK1
+                .Cells(13, i품목열).Text = MK1
             ElseIf rd면세.Checked Then
-                .Cells(13, aviy).Text = ME1
+                .Cells(13, i품목열).Text = ME1
             ElseIf rd영세.Checked Then
-                .Cells(13, aviy).Text = EE1
+                .Cells(13, i품목열).Text = EE1
             Else
-                .Cells(13, aviy).Text = Remk
+                .Cells(13, i품목열).Text = Remk
             End If
-            If .Cells(13, aviy).Text = "" Then
-                .Cells(13, aviy).Text = SAB_remk
+            If .Cells(13, i품목열).Text = "" Then
+                .Cells(13, i품목열).Text = SAB_remk
             End If
 
             If rd비과세.Checked And ck비과세나누기.Checked Then
@@ -446,13 +446,13 @@ Partial Public Class XVAT
                 ' gives 10000 and 1000, and 10500 gives round(9545.45) = 9545 and 955.
                 Dim 공급가액 As Decimal = util.ROUND(CDec(공급가액총계 / 1.1), 0)
                 Dim 세액 As Decimal = 공급가액총계 - 공급가액
-                .Cells(13, avjc).Text = util.TRG(공급가액, config.xxPICGUM, "0")
-                .Cells(13, avjd).Text = util.TRG(세액, config.xxPICGUM, "0")
+                .Cells(13, i공급가열).Text = util.TRG(공급가액, config.xxPICGUM, "0")
+                .Cells(13, i세액열).Text = util.TRG(세액, config.xxPICGUM, "0")
             Else
-                .Cells(13, avjc).Text = util.TRG(공급가액총계, config.xxPICGUM)
+                .Cells(13, i공급가열).Text = util.TRG(공급가액총계, config.xxPICGUM)
                 ' Under 면세 the tax cell is left alone; the tax-type handler has already cleared
                 ' and locked it.
-                If rd면세.Checked = False Then .Cells(13, avjd).Text = util.TRG(세액총계, config.xxPICGUM)
+                If rd면세.Checked = False Then .Cells(13, i세액열).Text = util.TRG(세액총계, config.xxPICGUM)
             End If
 
             If ck미발행분.Checked Then
@@ -472,8 +472,8 @@ Partial Public Class XVAT
                 VAT.XVAT_F거래검색(avhe, dt거래검색1.Value, dt거래검색2.Value, 공급가액총계, 세액총계, target)
                 ' In this branch, the totals as they stand after the call are written straight
                 ' into row 13 and the summary cells, so rows 14–16 are not added in.
-                .Cells(13, avjc).Text = util.TRG(공급가액총계, config.xxPICGUM, "0")
-                .Cells(13, avjd).Text = util.TRG(세액총계, config.xxPICGUM, "0")
+                .Cells(13, i공급가열).Text = util.TRG(공급가액총계, config.xxPICGUM, "0")
+                .Cells(13, i세액열).Text = util.TRG(세액총계, config.xxPICGUM, "0")
                 .Cells(10, 4).Text = util.TRG(공급가액총계, config.xxPICGUM)
                 .Cells(10, 17).Text = util.TRG(세액총계, config.xxPICGUM)
                 .Cells(18, 0).Text = util.TRG(공급가액총계 + 세액총계, config.xxPICGUM)
@@ -486,7 +486,7 @@ Partial Public Class XVAT
     End Sub
 
     ''' <summary>
-    ''' Sums columns avjc and avjd over rows 13–16 into avjg and avjh, then writes supply (10,4),
+    ''' Sums columns i공급가열 and i세액열 over rows 13–16 into d공급가합계 and d세액합계, then writes supply (10,4),
     ''' tax (10,17) and their sum (18,0). For example, supply 1000 and 2000 with tax 100 and 200
     ''' give 3000, 300 and 3300.
     ''' </summary>
@@ -494,17 +494,17 @@ Partial Public Class XVAT
 
         ' Both totals are form fields that persist between calls, so they are zeroed before each
         ' re-summing.
-        avjg = 0
-        avjh = 0
+        d공급가합계 = 0
+        d세액합계 = 0
         For i As Integer = 0 To 3
             ' Each cell's Value goes through drVAL before being added, so each cell counts as
             ' whatever number drVAL gives for its text.
-            avjg = CDec(avjg + util.drVAL(CStr(sheet.Cells(13 + i, avjc).Value), True))
-            avjh = CDec(avjh + util.drVAL(CStr(sheet.Cells(13 + i, avjd).Value), True))
+            d공급가합계 = CDec(d공급가합계 + util.drVAL(CStr(sheet.Cells(13 + i, i공급가열).Value), True))
+            d세액합계 = CDec(d세액합계 + util.drVAL(CStr(sheet.Cells(13 + i, i세액열).Value), True))
         Next
-        sheet.Cells(10, 4).Text = util.TRG(avjg, config.xxPICGUM)
-        sheet.Cells(10, 17).Text = util.TRG(avjh, config.xxPICGUM)
-        sheet.Cells(18, 0).Text = util.TRG(avjg + avjh, config.xxPICGUM)
+        sheet.Cells(10, 4).Text = util.TRG(d공급가합계, config.xxPICGUM)
+        sheet.Cells(10, 17).Text = util.TRG(d세액합계, config.xxPICGUM)
+        sheet.Cells(18, 0).Text = util.TRG(d공급가합계 + d세액합계, config.xxPICGUM)
 
     End Sub
 

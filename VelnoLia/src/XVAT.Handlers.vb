@@ -12,7 +12,7 @@ Partial Public Class XVAT
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Refreshed from the avja, avjb, avjc and avjd cells of the active item row on every
+    ''' Refreshed from the i수량열, i단가열, i공급가열 and i세액열 cells of the active item row on every
     ''' navigation key, so each step computes from what was just typed.
     ''' </summary>
     Dim avht, avhv, avhw, avhx As Decimal
@@ -61,28 +61,28 @@ Partial Public Class XVAT
         If e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab Or stArrow Then
             ' Rows 13 to 16 are the item lines handled with amount calculation.
             If stRow >= 13 And stRow <= 16 Then
-                avht = CDec(drVAL(FpS매출.Cells(stRow, avja).Text))
-                avhv = CDec(drVAL(FpS매출.Cells(stRow, avjb).Text))
-                avhw = CDec(drVAL(FpS매출.Cells(stRow, avjc).Text))
-                avhx = CDec(drVAL(FpS매출.Cells(stRow, avjd).Text))
+                avht = CDec(drVAL(FpS매출.Cells(stRow, i수량열).Text))
+                avhv = CDec(drVAL(FpS매출.Cells(stRow, i단가열).Text))
+                avhw = CDec(drVAL(FpS매출.Cells(stRow, i공급가열).Text))
+                avhx = CDec(drVAL(FpS매출.Cells(stRow, i세액열).Text))
                 Select Case stCol
-                    Case aviy
-                        FpS매출.SetActiveCell(stRow, aviz)
-                    Case aviz
-                        FpS매출.SetActiveCell(stRow, avja)
-                    Case avja
-                        FpS매출.Cells(stRow, avja).Text = TRA(avht, xxPICEA)
-                        ' The avjc amount is always avht times avhv. For example, 3 and 1,500 give
+                    Case i품목열
+                        FpS매출.SetActiveCell(stRow, i규격열)
+                    Case i규격열
+                        FpS매출.SetActiveCell(stRow, i수량열)
+                    Case i수량열
+                        FpS매출.Cells(stRow, i수량열).Text = TRA(avht, xxPICEA)
+                        ' The i공급가열 amount is always avht times avhv. For example, 3 and 1,500 give
                         ' 4,500.
-                        FpS매출.Cells(stRow, avjc).Text = TRA(avht * avhv, xxPICGUM)
-                        FpS매출.SetActiveCell(stRow, avjb)
-                    Case avjb
-                        FpS매출.Cells(stRow, avjb).Text = TRA(avhv, xxPICPR)
-                        FpS매출.Cells(stRow, avjc).Text = TRA(avht * avhv, xxPICGUM)
-                        FpS매출.SetActiveCell(stRow, avjc)
-                    Case avjc
+                        FpS매출.Cells(stRow, i공급가열).Text = TRA(avht * avhv, xxPICGUM)
+                        FpS매출.SetActiveCell(stRow, i단가열)
+                    Case i단가열
+                        FpS매출.Cells(stRow, i단가열).Text = TRA(avhv, xxPICPR)
+                        FpS매출.Cells(stRow, i공급가열).Text = TRA(avht * avhv, xxPICGUM)
+                        FpS매출.SetActiveCell(stRow, i공급가열)
+                    Case i공급가열
                         Dim st공급가, st세액 As Decimal
-                        FpS매출.Cells(stRow, avjc).Text = TRA(avhw, xxPICGUM)
+                        FpS매출.Cells(stRow, i공급가열).Text = TRA(avhw, xxPICGUM)
                         ' With non-taxable and split both checked, the entered amount is treated
                         ' as tax-included. Otherwise, a zero tax cell gets avhw * svFBUGA unless
                         ' exempt or zero-rated is chosen. With svFBUGA at 0.1, 10,000 gives 1,000.
@@ -93,27 +93,27 @@ Partial Public Class XVAT
                             ' Tax is taken as the remainder, so supply plus tax equals the entered
                             ' total exactly. For example, 10,500 - 9,545 = 955.
                             st세액 = avhw - st공급가
-                            FpS매출.Cells(stRow, avjc).Text = TRA(st공급가, xxPICGUM)
-                            FpS매출.Cells(stRow, avjd).Text = TRA(st세액, xxPICGUM)
+                            FpS매출.Cells(stRow, i공급가열).Text = TRA(st공급가, xxPICGUM)
+                            FpS매출.Cells(stRow, i세액열).Text = TRA(st세액, xxPICGUM)
                         ElseIf avhx = 0 And Not rd면세.Checked And Not rd영세.Checked And svFBUGA > 0 Then
                             '부가세가 0인경우 기본부가세율로 변환
-                            FpS매출.Cells(stRow, avjd).Text = TRA(avhw * svFBUGA, xxPICGUM)
+                            FpS매출.Cells(stRow, i세액열).Text = TRA(avhw * svFBUGA, xxPICGUM)
                         End If
-                        FpS매출.SetActiveCell(stRow, avjd)
-                    Case avjd
+                        FpS매출.SetActiveCell(stRow, i세액열)
+                    Case i세액열
                         ' A value strictly between -1 and 1 is read as a rate on avhw: 0.1 on
                         ' 20,000 gives 2,000. Anything else is kept as an amount.
                         If avhx < 1 And avhx > -1 Then
-                            FpS매출.Cells(stRow, avjd).Text = TRA(avhw * avhx, xxPICGUM)
+                            FpS매출.Cells(stRow, i세액열).Text = TRA(avhw * avhx, xxPICGUM)
                         Else
-                            FpS매출.Cells(stRow, avjd).Text = TRA(avhx, xxPICGUM)
+                            FpS매출.Cells(stRow, i세액열).Text = TRA(avhx, xxPICGUM)
                         End If
-                        FpS매출.SetActiveCell(stRow, avje)
-                    Case avje
+                        FpS매출.SetActiveCell(stRow, i비고열)
+                    Case i비고열
                         ' Within this block, rows 13 to 15 go to the next row's first column.
                         ' Row 16 jumps to cell (20, 5).
                         If stRow >= 13 And stRow <= 15 Then
-                            FpS매출.SetActiveCell(stRow + 1, aviy)
+                            FpS매출.SetActiveCell(stRow + 1, i품목열)
                         Else
                             FpS매출.SetActiveCell(20, 5)
                         End If
@@ -172,7 +172,7 @@ Partial Public Class XVAT
                 ElseIf stRow = 8 And stCol = 20 Then
                     FpS매출.SetActiveCell(11, 4)
                 ElseIf stRow = 11 And stCol = 4 Then
-                    FpS매출.SetActiveCell(13, aviy)
+                    FpS매출.SetActiveCell(13, i품목열)
                 ElseIf stRow = 18 And stCol = 5 Then
                     FpS매출.SetActiveCell(18, 10)
                 ElseIf stRow = 18 And stCol = 10 Then

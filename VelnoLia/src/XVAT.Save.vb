@@ -86,14 +86,14 @@ Partial Public Class XVAT
             ' converts it. If the cell yields 3, only the 2/3/4 branch runs.
             txw = CInt(util.drVAL(util.drLEFT(FpS매출.Cells(10, 25).Text, 1), True))
             If txw = 0 Then
-                If avjg < 0 Or avjh < 0 Then
+                If d공급가합계 < 0 Or d세액합계 < 0 Then
                     MsgBox("과세구분이 '0'일 경우 세액은 음수가 될수 없습니다!!!", MsgBoxStyle.Critical, "오류") : Return -1
                 End If
             ElseIf txw = 2 Or txw = 3 Or txw = 4 Then
-                ' For class 3 or 4, a positive avjg or avjh stops the save. For class 2 that test
+                ' For class 3 or 4, a positive d공급가합계 or d세액합계 stops the save. For class 2 that test
                 ' is skipped, but the business number in cell (11,4) must still be at least 10
                 ' characters.
-                If txw <> 2 And (avjg > 0 Or avjh > 0) Then
+                If txw <> 2 And (d공급가합계 > 0 Or d세액합계 > 0) Then
                     MsgBox("과세구분이 2,3,4번일 경우 세액에 양수가 입력되어야 한다.", MsgBoxStyle.Critical, FpS매출.Cells(10, 25).Text) : Return -1
                 ElseIf FpS매출.Cells(11, 4).Text.Length < 10 Then
                     MsgBox("과세구분 2,3,4번일 경우 사업자번호를 정확하게 입력해야 합니다!!!", MsgBoxStyle.Critical, FpS매출.Cells(11, 4).Text) : Return -1
@@ -204,8 +204,8 @@ Partial Public Class XVAT
         CMD.Parameters("@INVCMD_TAXGBN").Value = avhe
         CMD.Parameters("@INVCMD_TRADEGBN").Value = WORK
 
-        CMD.Parameters("@INVCMD_SUPPLYAMT").Value = avjg        '세금계산서 금액
-        CMD.Parameters("@INVCMD_TAXAMT").Value = avjh        '세금계산서 세액
+        CMD.Parameters("@INVCMD_SUPPLYAMT").Value = d공급가합계        '세금계산서 금액
+        CMD.Parameters("@INVCMD_TAXAMT").Value = d세액합계        '세금계산서 세액
         CMD.Parameters("@INVCMD_S_CORPSERIAL").Value = FpS매출.Cells(0, 26).Text
         CMD.Parameters("@INVCMD_R_CORPSERIAL").Value = FpS매출.Cells(0, 29).Text
 
@@ -272,13 +272,13 @@ Partial Public Class XVAT
         End If
 
         ' Item rows sit at sheet rows 13 to 16; i = 1 reads row 13. Quantity, price, amount and
-        ' tax come from the columns held in avja to avjd.
+        ' tax come from the columns held in i수량열 to i세액열.
         For i = 1 To 4
             temp2 = FpS매출.Cells(13 + i - 1, 0).Text & FpS매출.Cells(13 + i - 1, 1).Text   '품목 담당자
-            avht = util.drVAL(FpS매출.Cells(13 + i - 1, avja).Text(), True) '품목 수량
-            avhv = util.drVAL(FpS매출.Cells(13 + i - 1, avjb).Text(), True) '품목 단가
-            avhw = util.drVAL(FpS매출.Cells(13 + i - 1, avjc).Text(), True) '품목 금액
-            avhx = util.drVAL(FpS매출.Cells(13 + i - 1, avjd).Text(), True) '품목 세액
+            avht = util.drVAL(FpS매출.Cells(13 + i - 1, i수량열).Text(), True) '품목 수량
+            avhv = util.drVAL(FpS매출.Cells(13 + i - 1, i단가열).Text(), True) '품목 단가
+            avhw = util.drVAL(FpS매출.Cells(13 + i - 1, i공급가열).Text(), True) '품목 금액
+            avhx = util.drVAL(FpS매출.Cells(13 + i - 1, i세액열).Text(), True) '품목 세액
             ' A row counts as filled when columns 0 and 1 hold text or any of the four amounts is
             ' nonzero. Only a filled row, with date printing left on, gets its date from F날짜변환.
             ' Every other row stores an empty date.

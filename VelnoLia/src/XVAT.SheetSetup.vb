@@ -19,16 +19,16 @@ Partial Public Class XVAT
     ''' </summary>
     Private avis As String
     ''' <summary>
-    ''' aviy through avje are the item-row columns (rows 13 to 16) that F시트셀목록작성 copies into 시트셀목록: item,
+    ''' i품목열 through i비고열 are the item-row columns (rows 13 to 16) that F시트셀목록작성 copies into 시트셀목록: item,
     ''' spec, quantity, unit price, supply, VAT and remark, where F수정시트채우기 writes them.
     ''' </summary>
-    Private aviy As Integer = 2
-    Private aviz As Integer = 8
-    Private avja As Integer = 11
-    Private avjb As Integer = 14
-    Private avjc As Integer = 19
-    Private avjd As Integer = 25
-    Private avje As Integer = 30
+    Private i품목열 As Integer = 2
+    Private i규격열 As Integer = 8
+    Private i수량열 As Integer = 11
+    Private i단가열 As Integer = 14
+    Private i공급가열 As Integer = 19
+    Private i세액열 As Integer = 25
+    Private i비고열 As Integer = 30
 
     ''' <summary>
     ''' Each method here returns at once, doing nothing, when the guard call with its own number
@@ -76,13 +76,13 @@ Partial Public Class XVAT
         Do
             시트셀목록.Add(New Integer(1) {13 + idx, 0})
             시트셀목록.Add(New Integer(1) {13 + idx, 1})
-            시트셀목록.Add(New Integer(1) {13 + idx, Me.aviy})
-            시트셀목록.Add(New Integer(1) {13 + idx, Me.aviz})
-            시트셀목록.Add(New Integer(1) {13 + idx, Me.avja})
-            시트셀목록.Add(New Integer(1) {13 + idx, Me.avjb})
-            시트셀목록.Add(New Integer(1) {13 + idx, Me.avjc})
-            시트셀목록.Add(New Integer(1) {13 + idx, Me.avjd})
-            시트셀목록.Add(New Integer(1) {13 + idx, Me.avje})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.i품목열})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.i규격열})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.i수량열})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.i단가열})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.i공급가열})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.i세액열})
+            시트셀목록.Add(New Integer(1) {13 + idx, Me.i비고열})
             idx = idx + 1
         Loop While idx <= 3
         ' A single cell at row 17, column 29, between the item rows and the row-18 cells.

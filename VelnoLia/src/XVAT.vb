@@ -134,7 +134,7 @@ Partial Public Class XVAT
     ''' Decimal fields start at 0D. Decimal holds amounts exactly, without binary floating-point
     ''' rounding.
     ''' </summary>
-    Dim avjg, avjh, lineUnitPrice, lineSupplyAmount, lineTaxAmount As Decimal
+    Dim d공급가합계, d세액합계, lineUnitPrice, lineSupplyAmount, lineTaxAmount As Decimal
     Dim mNum8, mNum9, mNum10, mNum11 As Integer
     Dim mText8, mText9, mText10, mText11, mText12 As String
     Dim mText13, mText14 As String
