@@ -22,12 +22,12 @@ Partial Public Class XBROW
     ''' Fallback colour for each of the nine slots, used when a saved entry gives no red, green or
     ''' blue part.
     ''' </summary>
-    Private atgd() As Color
+    Private 기본색목록() As Color
 
     ''' <summary>
     ''' The saved colour string split on ";", padded to nine entries before use.
     ''' </summary>
-    Private atge() As String
+    Private 저장색목록() As String
 
     '20060918
     ''' <summary>
@@ -48,7 +48,7 @@ Partial Public Class XBROW
 
     ''' <summary>
     ''' Reads saved colours only when p컬러자료 is empty; otherwise the split works on p컬러자료 itself,
-    ''' and any slot it does not give falls back to its default in atgd.
+    ''' and any slot it does not give falls back to its default in 기본색목록.
     ''' </summary>
     Public Sub F사용자컬러읽기(ByVal p컬러자료 As String)
         Dim strData As String = ""
@@ -63,13 +63,13 @@ Partial Public Class XBROW
             End If
             ' ReDim Preserve extends the array to nine entries so indexes 0 to 8 always exist;
             ' added entries are Nothing and also fall back to defaults.
-            atge = Split(strData, ";")
+            저장색목록 = Split(strData, ";")
 
-            ReDim Preserve atge(8)
+            ReDim Preserve 저장색목록(8)
             For 행 As Integer = 0 To 8
                 ' Any exception leaves the loop, and the Catch ignores it, so slots already set
                 ' keep their new colour and later slots keep what they had.
-                ac컬러(행) = F사용자색(atge(행), atgd(행))
+                ac컬러(행) = F사용자색(저장색목록(행), 기본색목록(행))
             Next
         Catch ex As Exception
 
