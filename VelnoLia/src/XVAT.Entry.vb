@@ -347,7 +347,7 @@ Partial Public Class XVAT
             For i = 0 To dt.DefaultView.Count - 1
                 Dim dv As DataRowView = dt.DefaultView(i)
                 SANO = Convert.ToInt32(util.NullToNum(dv("taxtype")))
-                avhx = CDec(dv("vat"))
+                d세액 = CDec(dv("vat"))
                 avhp = CInt(dv("mid"))
                 avhq = CInt(dv("sanja"))
                 avhr = CInt(dv("chkdrgno"))
@@ -376,7 +376,7 @@ Partial Public Class XVAT
                         Select Case avhp
                             Case 1, 5, 8, 11, 30, 31
                                 If avhp = 1 Or avhp = 11 Then
-                                    공급가액총계 = 공급가액총계 + (avhw + avhx)
+                                    공급가액총계 = 공급가액총계 + (avhw + d세액)
                                 Else
                                     공급가액총계 = 공급가액총계 + avhw
                                 End If
@@ -387,7 +387,7 @@ Partial Public Class XVAT
                     If avhe = avhr Then
                         Select Case avhp
                             Case 12
-                                공급가액총계 = 공급가액총계 + (avhw + avhx)
+                                공급가액총계 = 공급가액총계 + (avhw + d세액)
                             Case 28
                                 공급가액총계 = 공급가액총계 + avhw
                         End Select
@@ -402,20 +402,20 @@ Partial Public Class XVAT
                         ' supply only, from zero-vat rows with taxtype 1 (면세), taxtype 3 (영세), or
                         ' any other taxtype (비과세).
                         If rd과세.Checked Then
-                            If avhx <> 0 Then
+                            If d세액 <> 0 Then
                                 공급가액총계 = 공급가액총계 + avhw
-                                세액총계 = 세액총계 + avhx
+                                세액총계 = 세액총계 + d세액
                             End If
                         ElseIf rd면세.Checked Then
-                            If avhx = 0 And SANO = 1 Then
+                            If d세액 = 0 And SANO = 1 Then
                                 공급가액총계 = 공급가액총계 + avhw
                             End If
                         ElseIf rd영세.Checked Then
-                            If avhx = 0 And SANO = 3 Then
+                            If d세액 = 0 And SANO = 3 Then
                                 공급가액총계 = 공급가액총계 + avhw
                             End If
                         Else
-                            If avhx = 0 And SANO <> 1 And SANO <> 3 Then
+                            If d세액 = 0 And SANO <> 1 And SANO <> 3 Then
                                 공급가액총계 = 공급가액총계 + avhw
                             End If
 

@@ -15,7 +15,7 @@ Partial Public Class XVAT
     ''' Refreshed from the i수량열, i단가열, i공급가열 and i세액열 cells of the active item row on every
     ''' navigation key, so each step computes from what was just typed.
     ''' </summary>
-    Dim avht, avhv, avhw, avhx As Decimal
+    Dim d수량, d단가, avhw, d세액 As Decimal
     ''' <summary>
     ''' Re-entry guard: resetting SelectedIndex inside the tab-change handler raises the same event
     ''' again.
@@ -61,24 +61,24 @@ Partial Public Class XVAT
         If e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab Or stArrow Then
             ' Rows 13 to 16 are the item lines handled with amount calculation.
             If stRow >= 13 And stRow <= 16 Then
-                avht = CDec(drVAL(FpS매출.Cells(stRow, i수량열).Text))
-                avhv = CDec(drVAL(FpS매출.Cells(stRow, i단가열).Text))
+                d수량 = CDec(drVAL(FpS매출.Cells(stRow, i수량열).Text))
+                d단가 = CDec(drVAL(FpS매출.Cells(stRow, i단가열).Text))
                 avhw = CDec(drVAL(FpS매출.Cells(stRow, i공급가열).Text))
-                avhx = CDec(drVAL(FpS매출.Cells(stRow, i세액열).Text))
+                d세액 = CDec(drVAL(FpS매출.Cells(stRow, i세액열).Text))
                 Select Case stCol
                     Case i품목열
                         FpS매출.SetActiveCell(stRow, i규격열)
                     Case i규격열
                         FpS매출.SetActiveCell(stRow, i수량열)
                     Case i수량열
-                        FpS매출.Cells(stRow, i수량열).Text = TRA(avht, xxPICEA)
-                        ' The i공급가열 amount is always avht times avhv. For example, 3 and 1,500 give
+                        FpS매출.Cells(stRow, i수량열).Text = TRA(d수량, xxPICEA)
+                        ' The i공급가열 amount is always d수량 times d단가. For example, 3 and 1,500 give
                         ' 4,500.
-                        FpS매출.Cells(stRow, i공급가열).Text = TRA(avht * avhv, xxPICGUM)
+                        FpS매출.Cells(stRow, i공급가열).Text = TRA(d수량 * d단가, xxPICGUM)
                         FpS매출.SetActiveCell(stRow, i단가열)
                     Case i단가열
-                        FpS매출.Cells(stRow, i단가열).Text = TRA(avhv, xxPICPR)
-                        FpS매출.Cells(stRow, i공급가열).Text = TRA(avht * avhv, xxPICGUM)
+                        FpS매출.Cells(stRow, i단가열).Text = TRA(d단가, xxPICPR)
+                        FpS매출.Cells(stRow, i공급가열).Text = TRA(d수량 * d단가, xxPICGUM)
                         FpS매출.SetActiveCell(stRow, i공급가열)
                     Case i공급가열
                         Dim st공급가, st세액 As Decimal
@@ -95,7 +95,7 @@ Partial Public Class XVAT
                             st세액 = avhw - st공급가
                             FpS매출.Cells(stRow, i공급가열).Text = TRA(st공급가, xxPICGUM)
                             FpS매출.Cells(stRow, i세액열).Text = TRA(st세액, xxPICGUM)
-                        ElseIf avhx = 0 And Not rd면세.Checked And Not rd영세.Checked And svFBUGA > 0 Then
+                        ElseIf d세액 = 0 And Not rd면세.Checked And Not rd영세.Checked And svFBUGA > 0 Then
                             '부가세가 0인경우 기본부가세율로 변환
                             FpS매출.Cells(stRow, i세액열).Text = TRA(avhw * svFBUGA, xxPICGUM)
                         End If
@@ -103,10 +103,10 @@ Partial Public Class XVAT
                     Case i세액열
                         ' A value strictly between -1 and 1 is read as a rate on avhw: 0.1 on
                         ' 20,000 gives 2,000. Anything else is kept as an amount.
-                        If avhx < 1 And avhx > -1 Then
-                            FpS매출.Cells(stRow, i세액열).Text = TRA(avhw * avhx, xxPICGUM)
+                        If d세액 < 1 And d세액 > -1 Then
+                            FpS매출.Cells(stRow, i세액열).Text = TRA(avhw * d세액, xxPICGUM)
                         Else
-                            FpS매출.Cells(stRow, i세액열).Text = TRA(avhx, xxPICGUM)
+                            FpS매출.Cells(stRow, i세액열).Text = TRA(d세액, xxPICGUM)
                         End If
                         FpS매출.SetActiveCell(stRow, i비고열)
                     Case i비고열

@@ -84,20 +84,20 @@ Partial Public Class XVAT
             End If
             sheet.Cells(12 + i, 2).Text = DBstr
             sheet.Cells(12 + i, 8).Text = fpS.Cells(row, f.pos(StringPool.Decode(3912124) & util.PSTR(i), True, True)).Text
-            avht = util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912132) & util.PSTR(i), True, True)).Value, True)
-            avhv = util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912140) & util.PSTR(i), True, True)).Value, True)
+            d수량 = util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912132) & util.PSTR(i), True, True)).Value, True)
+            d단가 = util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912140) & util.PSTR(i), True, True)).Value, True)
             avhw = util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912148) & util.PSTR(i), True, True)).Value, True)
-            avhx = util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912156) & util.PSTR(i), True, True)).Value, True)
-            sheet.Cells(12 + i, 11).Text = util.TRG(avht, config.xxPICEA, StringPool.Decode(3912166))
-            sheet.Cells(12 + i, 14).Text = util.TRG(avhv, config.xxPICPR, StringPool.Decode(3912172))
+            d세액 = util.drVAL(fpS.Cells(row, f.pos(StringPool.Decode(3912156) & util.PSTR(i), True, True)).Value, True)
+            sheet.Cells(12 + i, 11).Text = util.TRG(d수량, config.xxPICEA, StringPool.Decode(3912166))
+            sheet.Cells(12 + i, 14).Text = util.TRG(d단가, config.xxPICPR, StringPool.Decode(3912172))
             ' Whether this line's DBstr text is empty decides which format argument util.TRG gets
             ' for the two amount cells in columns 19 and 25.
             If DBstr.Length > 0 Then
                 sheet.Cells(12 + i, 19).Text = util.TRG(avhw, config.xxPICGUM, StringPool.Decode(3912178))
-                sheet.Cells(12 + i, 25).Text = util.TRG(avhx, config.xxPICGUM, StringPool.Decode(3912184))
+                sheet.Cells(12 + i, 25).Text = util.TRG(d세액, config.xxPICGUM, StringPool.Decode(3912184))
             Else
                 sheet.Cells(12 + i, 19).Text = util.TRG(avhw, config.xxPICGUM, StringPool.Decode(3912190))
-                sheet.Cells(12 + i, 25).Text = util.TRG(avhx, config.xxPICGUM, StringPool.Decode(3912196))
+                sheet.Cells(12 + i, 25).Text = util.TRG(d세액, config.xxPICGUM, StringPool.Decode(3912196))
             End If
 
             sheet.Cells(12 + i, 30).Text = fpS.Cells(row, f.pos(StringPool.Decode(3912202) & util.PSTR(i), True, True)).Text

@@ -275,14 +275,14 @@ Partial Public Class XVAT
         ' tax come from the columns held in i수량열 to i세액열.
         For i = 1 To 4
             temp2 = FpS매출.Cells(13 + i - 1, 0).Text & FpS매출.Cells(13 + i - 1, 1).Text   '품목 담당자
-            avht = util.drVAL(FpS매출.Cells(13 + i - 1, i수량열).Text(), True) '품목 수량
-            avhv = util.drVAL(FpS매출.Cells(13 + i - 1, i단가열).Text(), True) '품목 단가
+            d수량 = util.drVAL(FpS매출.Cells(13 + i - 1, i수량열).Text(), True) '품목 수량
+            d단가 = util.drVAL(FpS매출.Cells(13 + i - 1, i단가열).Text(), True) '품목 단가
             avhw = util.drVAL(FpS매출.Cells(13 + i - 1, i공급가열).Text(), True) '품목 금액
-            avhx = util.drVAL(FpS매출.Cells(13 + i - 1, i세액열).Text(), True) '품목 세액
+            d세액 = util.drVAL(FpS매출.Cells(13 + i - 1, i세액열).Text(), True) '품목 세액
             ' A row counts as filled when columns 0 and 1 hold text or any of the four amounts is
             ' nonzero. Only a filled row, with date printing left on, gets its date from F날짜변환.
             ' Every other row stores an empty date.
-            If (temp2.Trim <> "" Or avht <> 0 Or avhv <> 0 Or avhw <> 0 Or avhx <> 0) And ck작성일자인쇄생략.Checked = False Then
+            If (temp2.Trim <> "" Or d수량 <> 0 Or d단가 <> 0 Or avhw <> 0 Or d세액 <> 0) And ck작성일자인쇄생략.Checked = False Then
                 temp = F날짜변환(i)
                 ' F날짜변환 returns a string array; 품목입력 in element 1 aborts the whole save, and the
                 ' connection is closed first.
@@ -297,16 +297,16 @@ Partial Public Class XVAT
             temp1 = FpS매출.Cells(13 + i - 1, 2).Text                                   '물품 규격/품명
             CMD.Parameters("@INVCMD_ITEM_" & util.PSTR(i)).Value = temp1
             CMD.Parameters("@INVCMD_ITEMUNIT_" & util.PSTR(i)).Value = FpS매출.Cells(13 + i - 1, 8).Text                 '물품 정보/동, 차종
-            CMD.Parameters("@INVCMD_ITEMQTY_" & util.PSTR(i)).Value = avht                                           '물품 수량
-            CMD.Parameters("@INVCMD_ITEMUPRICE_" & util.PSTR(i)).Value = avhv                                        '물품 단가
+            CMD.Parameters("@INVCMD_ITEMQTY_" & util.PSTR(i)).Value = d수량                                           '물품 수량
+            CMD.Parameters("@INVCMD_ITEMUPRICE_" & util.PSTR(i)).Value = d단가                                        '물품 단가
             CMD.Parameters("@INVCMD_ITEMSUPPLYAMT_" & util.PSTR(i)).Value = avhw                                     '물품 금액
-            CMD.Parameters("@INVCMD_ITEMTAXAMT_" & util.PSTR(i)).Value = avhx                                        '물품 세액
+            CMD.Parameters("@INVCMD_ITEMTAXAMT_" & util.PSTR(i)).Value = d세액                                        '물품 세액
             CMD.Parameters("@INVCMD_ITEMREMARK_" & util.PSTR(i)).Value = FpS매출.Cells(13 + i - 1, 30).Text             '적요/담당번호
 
             ' A row with a blank name and no amounts passes. A blank name with a nonzero amount or
             ' tax stops the save, even though earlier rows were already loaded into the command.
             If temp1.Trim.Length = 0 Then
-                If avhw <> 0 Or avhx <> 0 Then
+                If avhw <> 0 Or d세액 <> 0 Then
                     MsgBox("품목에 금액이 입력되어있으나 품목명이 공란입니다. 확인후 다시 작업하세요!!!", MsgBoxStyle.Critical, "작업중단")
                     CNN.Close()
                     Return -1
