@@ -18,38 +18,38 @@ Partial Public Class DeskTop
 
         '-----------------------------------------
         '-----------------------------------------
-        gvp.Add(ctm최근검색1)
-        gvp.Add(ctm최근검색2)
-        gvp.Add(ctm최근검색3)
-        gvp.Add(ctm최근검색4)
-        gvp.Add(ctm최근검색5)
-        gvp.Add(ctm최근검색6)
-        gvp.Add(ctm최근검색7)
-        gvp.Add(ctm최근검색8)
-        gvp.Add(ctm최근검색9)
-        gvp.Add(ctm최근검색10)
-        gvp.Add(ctm최근검색11)
-        gvp.Add(ctm최근검색12)
-        gvp.Add(ctm최근검색13)
-        gvp.Add(ctm최근검색14)
-        gvp.Add(ctm최근검색15)
-        gvp.Add(ctm최근검색16)
-        gvp.Add(ctm최근검색17)
-        gvp.Add(ctm최근검색18)
-        gvp.Add(ctm최근검색19)
-        gvp.Add(ctm최근검색20)
+        m최근검색메뉴.Add(ctm최근검색1)
+        m최근검색메뉴.Add(ctm최근검색2)
+        m최근검색메뉴.Add(ctm최근검색3)
+        m최근검색메뉴.Add(ctm최근검색4)
+        m최근검색메뉴.Add(ctm최근검색5)
+        m최근검색메뉴.Add(ctm최근검색6)
+        m최근검색메뉴.Add(ctm최근검색7)
+        m최근검색메뉴.Add(ctm최근검색8)
+        m최근검색메뉴.Add(ctm최근검색9)
+        m최근검색메뉴.Add(ctm최근검색10)
+        m최근검색메뉴.Add(ctm최근검색11)
+        m최근검색메뉴.Add(ctm최근검색12)
+        m최근검색메뉴.Add(ctm최근검색13)
+        m최근검색메뉴.Add(ctm최근검색14)
+        m최근검색메뉴.Add(ctm최근검색15)
+        m최근검색메뉴.Add(ctm최근검색16)
+        m최근검색메뉴.Add(ctm최근검색17)
+        m최근검색메뉴.Add(ctm최근검색18)
+        m최근검색메뉴.Add(ctm최근검색19)
+        m최근검색메뉴.Add(ctm최근검색20)
         Dim rstr() As String
         ' The saved recent-search text is split into entries, and the twenty menu items registered
-        ' in gvp above receive them in order. If the config value is empty, the loop below still
+        ' in m최근검색메뉴 above receive them in order. If the config value is empty, the loop below still
         ' assigns all twenty slots.
         rstr = drSPLIT( _
       cfgRead("최근검색", "", ""), _
       "ㅐㅐㅐㅐR", _
       20, 1000)
-        ' Index i matches the order of the gvp.Add calls, so the first split entry goes to
+        ' Index i matches the order of the m최근검색메뉴.Add calls, so the first split entry goes to
         ' ctm최근검색1. The loop assumes rstr has at least twenty elements.
         For i As Integer = 0 To 19
-            gvp(i).Text = rstr(i)
+            m최근검색메뉴(i).Text = rstr(i)
         Next
 
         ctm가비아서버.Visible = False
@@ -102,24 +102,24 @@ Partial Public Class DeskTop
 
         ' The saved layout string is read under key guy. When nothing usable is stored, the
         ' default gux is used, so the fixed-width parsing below always gets some text.
-        guw = cfgRead(guy, gux, "")
-        If guw.Trim = "" Then guw = gux
-        ' guw is parsed as fixed-width fields: characters 1–4, 5–8, 9–13 and 14–18. For example,
+        m화면배치 = cfgRead(guy, gux, "")
+        If m화면배치.Trim = "" Then m화면배치 = gux
+        ' m화면배치 is parsed as fixed-width fields: characters 1–4, 5–8, 9–13 and 14–18. For example,
         ' "0010002000800600" followed by "00600" passes 800, 600, 20 and 10 to F폼조정_독립, in that
         ' argument order.
-        F폼조정_독립(Me, CInt(drVAL(SUBS(guw, 9, 5), True)), CInt(drVAL(SUBS(guw, 14, 5), True)), CInt(drVAL(SUBS(guw, 5, 4), True)), CInt(drVAL(SUBS(guw, 1, 4), True)), False)
+        F폼조정_독립(Me, CInt(drVAL(SUBS(m화면배치, 9, 5), True)), CInt(drVAL(SUBS(m화면배치, 14, 5), True)), CInt(drVAL(SUBS(m화면배치, 5, 4), True)), CInt(drVAL(SUBS(m화면배치, 1, 4), True)), False)
 
-        ' Everything from position 19 onward is kept in guv as the remainder of the layout string.
-        guv = SUBS(guw, 19, 10000000)
+        ' Everything from position 19 onward is kept in m화면배치나머지 as the remainder of the layout string.
+        m화면배치나머지 = SUBS(m화면배치, 19, 10000000)
         '-------------------------------------------------
         '거래처 리스트 
         '-------------------------------------------------
-        guz = New fp유틸(Fp거래처)
+        m거래처열 = New fp유틸(Fp거래처)
         With Fp거래처
             ' Each row of spFIELD is one grid column. The first item is the header text, and the
             ' two empty strings leave the other per-column settings blank. The row order is the
             ' column order.
-            guz.spFIELD = New String(,) { _
+            m거래처열.spFIELD = New String(,) { _
   {"업체명", "", ""}, _
   {"대표자", "", ""}, _
   {"사업자번호", "", ""}, _
@@ -140,10 +140,10 @@ Partial Public Class DeskTop
   {"자료5", "", ""}, _
   {"주소", "", ""} _
  }
-            guz.spEXTEND = New String(,) {}
+            m거래처열.spEXTEND = New String(,) {}
             ' spFIELD and spEXTEND are both assigned before fp정의 runs, so the grid is built from
             ' these arrays.
-            guz.fp정의(False, True)
+            m거래처열.fp정의(False, True)
             .ScrollBarTrackPolicy = ScrollBarTrackPolicy.Both
 
         End With
@@ -164,11 +164,11 @@ Partial Public Class DeskTop
         '-------------------------------------------------
         '최근거래처 
         '-------------------------------------------------
-        gva = New fp유틸(Fp최근거래)
+        m최근거래열 = New fp유틸(Fp최근거래)
         With Fp최근거래
             ' Unlike the customer grid, some columns here carry xxPICEA, xxPICPR or xxPICGUM in
             ' the second slot, and there is no 주소 column.
-            gva.spFIELD = New String(,) { _
+            m최근거래열.spFIELD = New String(,) { _
   {"업체명", "", ""}, _
   {"대표자", "", ""}, _
   {"사업자번호", "", ""}, _
@@ -188,8 +188,8 @@ Partial Public Class DeskTop
   {"자료4", "", ""}, _
   {"자료5", "", ""} _
  }
-            gva.spEXTEND = New String(,) {}
-            gva.fp정의(False, True)
+            m최근거래열.spEXTEND = New String(,) {}
+            m최근거래열.fp정의(False, True)
         End With
         With Fp최근거래S
             .Rows.Default.Resizable = False
@@ -205,10 +205,10 @@ Partial Public Class DeskTop
         '-------------------------------------------------
         '품목 
         '-------------------------------------------------
-        gvb = New fp유틸(Fp품목)
+        m품목열 = New fp유틸(Fp품목)
 
         With Fp품목
-            gvb.spFIELD = New String(,) { _
+            m품목열.spFIELD = New String(,) { _
   {"품명", "", ""}, _
 {"규격", "", ""}, _
 {"수량", "", ""}, _
@@ -217,8 +217,8 @@ Partial Public Class DeskTop
 {"비고", "", ""} _
 }
 
-            gvb.spEXTEND = New String(,) {}
-            gvb.fp정의(False, True)
+            m품목열.spEXTEND = New String(,) {}
+            m품목열.fp정의(False, True)
         End With
         With Fp품목S
             .Rows.Default.Resizable = False
@@ -244,10 +244,10 @@ Partial Public Class DeskTop
         '-------------------------------------------------
         Fp용지.ContextMenu = Me.ContextMenu1
         ' The paper grid alone gets ContextMenu1, so that menu appears on right-click here.
-        gvc = New fp유틸(Fp용지)
+        m용지목록열 = New fp유틸(Fp용지)
 
         With Fp용지
-            gvc.spFIELD = New String(,) { _
+            m용지목록열.spFIELD = New String(,) { _
  {"수신시각", "", ""}, _
 {"업체명", "", ""}, _
 {"종류", "", ""}, _
@@ -263,8 +263,8 @@ Partial Public Class DeskTop
 {"계좌번호", "", ""} _
 }
 
-            gvc.spEXTEND = New String(,) {}
-            gvc.fp정의(False, True)
+            m용지목록열.spEXTEND = New String(,) {}
+            m용지목록열.fp정의(False, True)
         End With
         With Fp용지S
             .Rows.Default.Resizable = False
@@ -280,9 +280,9 @@ Partial Public Class DeskTop
         '-------------------------------------------------
         '메신저 
         '-------------------------------------------------
-        gvd = New fp유틸(Fp메신저)
+        m메신저목록열 = New fp유틸(Fp메신저)
         With Fp메신저
-            gvd.spFIELD = New String(,) { _
+            m메신저목록열.spFIELD = New String(,) { _
 {"수신시간", "", ""}, _
 {"업체명", "", ""}, _
 {"담당자", "", ""}, _
@@ -297,8 +297,8 @@ Partial Public Class DeskTop
 {"검색키", "", ""}, _
 {"Ver", "", ""} _
 }
-            gvd.spEXTEND = New String(,) {}
-            gvd.fp정의(False, True)
+            m메신저목록열.spEXTEND = New String(,) {}
+            m메신저목록열.fp정의(False, True)
         End With
         With Fp메신저S
             .Rows.Default.Resizable = False
@@ -314,10 +314,10 @@ Partial Public Class DeskTop
         '-------------------------------------------------
         '세금계산서 
         '-------------------------------------------------
-        gve = New fp유틸(Fp계산서)
+        m계산서열 = New fp유틸(Fp계산서)
         With Fp계산서
             ' Header text for the invoice grid columns; the last two columns get empty headers.
-            gve.spFIELD = New String(,) { _
+            m계산서열.spFIELD = New String(,) { _
                 {"작성일", "", ""}, _
                 {"거래처", "", ""}, _
                 {"사업자번호", "", ""}, _
@@ -336,8 +336,8 @@ Partial Public Class DeskTop
                 {"", "", ""}, _
                 {"", "", ""} _
             }
-            gve.spEXTEND = New String(,) {}
-            gve.fp정의(False, True)
+            m계산서열.spEXTEND = New String(,) {}
+            m계산서열.fp정의(False, True)
         End With
         With Fp계산서S
             .Rows.Default.Resizable = False
@@ -380,16 +380,16 @@ Partial Public Class DeskTop
             F버튼색상처리(BackColor, bt검색, bt상담기록, bt항목수정, bt항목추가)
         End If
 
-        ' With no fixed sales code (0), gvf stays empty, the search box keeps its default title
+        ' With no fixed sales code (0), m고정영업명 stays empty, the search box keeps its default title
         ' and consultation records are disabled. Otherwise the name read for that code becomes
-        ' both gvf and the group title.
+        ' both m고정영업명 and the group title.
         If cfg영업고정코드 = 0 Then
-            gvf = ""
+            m고정영업명 = ""
             gb검색.Text = "거래처검색"
             bt상담기록.Enabled = False
         Else
-            gvf = CStr(SaRead("SOLDANIX_HOUSE/고정님/영업명/", cfg영업고정코드, False))
-            gb검색.Text = gvf
+            m고정영업명 = CStr(SaRead("SOLDANIX_HOUSE/고정님/영업명/", cfg영업고정코드, False))
+            gb검색.Text = m고정영업명
         End If
         sub배치읽기()
 
@@ -431,8 +431,8 @@ Partial Public Class DeskTop
         Timer_2sec.Enabled = True
 
         Me.Cursor = Cursors.Arrow
-        ' gup is set as the very last step, marking that the whole setup above has completed.
-        gup = True
+        ' m초기설정완료 is set as the very last step, marking that the whole setup above has completed.
+        m초기설정완료 = True
     End Sub
 
 End Class

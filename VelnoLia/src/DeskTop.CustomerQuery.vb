@@ -142,7 +142,7 @@ Partial Public Class DeskTop
             End If
         End If
 
-        ' An empty result clears the grid and returns early, so guq, gus and the label keep the
+        ' An empty result clears the grid and returns early, so m선택거래처코드, m선택거래처명 and the label keep the
         ' previous selection.
         If DT.Rows.Count = 0 Then
             Fp거래처S.RowCount = 0
@@ -162,20 +162,20 @@ Partial Public Class DeskTop
             r = DT.DefaultView(i)
             l = CInt(NullToNum(r("거래처코드")))
             ' The code column shows 미등록 for rows whose customer code is null or 0.
-            Fp거래처S.Cells(i, guz.pos("코드", True, True)).Text = StrIF(l = 0, "미등록", CStr(l))
-            Fp거래처S.Cells(i, guz.pos("거래처", True, True)).Text = CStr(r("거래처명"))  '거래처명
-            Fp거래처S.Cells(i, guz.pos("거래처그룹", True, True)).Text = NullToStr(r("거래처그룹")) '거래처그룹
-            Fp거래처S.Cells(i, guz.pos("그룹", True, True)).Text = NullToStr(r("그룹")) '소속그룹
-            Fp거래처S.Cells(i, guz.pos("유형", True, True)).Text = NullToStr(r("거래처유형")) '거래처유형
-            Fp거래처S.Cells(i, guz.pos("영업사원", True, True)).Text = NullToStr(r("영업사원")) '영업사원
-            Fp거래처S.Cells(i, guz.pos("약칭", True, True)).Text = NullToStr(r("약칭")) '약칭
-            Fp거래처S.Cells(i, guz.pos("사업자번호", True, True)).Text = NullToStr(r("사업자번호")) '사업자번호
-            Fp거래처S.Cells(i, guz.pos("업태", True, True)).Text = NullToStr(r("업태")) '업태
-            Fp거래처S.Cells(i, guz.pos("종목", True, True)).Text = NullToStr(r("종목")) '종목
-            Fp거래처S.Cells(i, guz.pos("대표자", True, True)).Text = NullToStr(r("대표자")) '대표자
-            Fp거래처S.Cells(i, guz.pos("전화번호", True, True)).Text = NullToStr(r("전화번호")) '전화번호
-            Fp거래처S.Cells(i, guz.pos("주소1", True, True)).Text = NullToStr(r("주소1")) '주소1
-            Fp거래처S.Cells(i, guz.pos("전자우편", True, True)).Text = NullToStr(r("전자우편"))  '전자우편
+            Fp거래처S.Cells(i, m거래처열.pos("코드", True, True)).Text = StrIF(l = 0, "미등록", CStr(l))
+            Fp거래처S.Cells(i, m거래처열.pos("거래처", True, True)).Text = CStr(r("거래처명"))  '거래처명
+            Fp거래처S.Cells(i, m거래처열.pos("거래처그룹", True, True)).Text = NullToStr(r("거래처그룹")) '거래처그룹
+            Fp거래처S.Cells(i, m거래처열.pos("그룹", True, True)).Text = NullToStr(r("그룹")) '소속그룹
+            Fp거래처S.Cells(i, m거래처열.pos("유형", True, True)).Text = NullToStr(r("거래처유형")) '거래처유형
+            Fp거래처S.Cells(i, m거래처열.pos("영업사원", True, True)).Text = NullToStr(r("영업사원")) '영업사원
+            Fp거래처S.Cells(i, m거래처열.pos("약칭", True, True)).Text = NullToStr(r("약칭")) '약칭
+            Fp거래처S.Cells(i, m거래처열.pos("사업자번호", True, True)).Text = NullToStr(r("사업자번호")) '사업자번호
+            Fp거래처S.Cells(i, m거래처열.pos("업태", True, True)).Text = NullToStr(r("업태")) '업태
+            Fp거래처S.Cells(i, m거래처열.pos("종목", True, True)).Text = NullToStr(r("종목")) '종목
+            Fp거래처S.Cells(i, m거래처열.pos("대표자", True, True)).Text = NullToStr(r("대표자")) '대표자
+            Fp거래처S.Cells(i, m거래처열.pos("전화번호", True, True)).Text = NullToStr(r("전화번호")) '전화번호
+            Fp거래처S.Cells(i, m거래처열.pos("주소1", True, True)).Text = NullToStr(r("주소1")) '주소1
+            Fp거래처S.Cells(i, m거래처열.pos("전자우편", True, True)).Text = NullToStr(r("전자우편"))  '전자우편
         Next i
 
         If Fp거래처S.RowCount > 0 Then
@@ -183,20 +183,20 @@ Partial Public Class DeskTop
             ' match in a wins over both because it is checked last.
             Dim schRowIndex As Integer
             schRowIndex = 0
-            If gut.Trim.Length > 0 Then
+            If m재선택거래처.Trim.Length > 0 Then
                 For i = 0 To Fp거래처S.RowCount - 1
-                    If Fp거래처S.Cells(i, guz.pos("거래처", True, True)).Text = gut Or _
-                        (guu.Trim.Length > 0 And Fp거래처S.Cells(i, guz.pos("유형", True, True)).Text = guu) Then
+                    If Fp거래처S.Cells(i, m거래처열.pos("거래처", True, True)).Text = m재선택거래처 Or _
+                        (m재선택유형.Trim.Length > 0 And Fp거래처S.Cells(i, m거래처열.pos("유형", True, True)).Text = m재선택유형) Then
                         schRowIndex = i
                         Exit For
                     End If
                 Next
-                gut = ""
-                guu = ""
+                m재선택거래처 = ""
+                m재선택유형 = ""
             End If
             If a > 0 Then
                 For i = 0 To Fp거래처S.RowCount - 1
-                    If drVAL(Fp거래처S.Cells(i, guz.pos("코드", True, True)).Text, True) = a Then
+                    If drVAL(Fp거래처S.Cells(i, m거래처열.pos("코드", True, True)).Text, True) = a Then
                         schRowIndex = i
                         Exit For
                     End If
@@ -207,14 +207,14 @@ Partial Public Class DeskTop
             Fp거래처S.SetActiveCell(schRowIndex, 0)
             Fp거래처S.AddSelection(schRowIndex, 0, 1, 1)
             Fp거래처.ShowRow(0, schRowIndex, VerticalPosition.Center)
-            guq = CInt(Fp거래처S.Cells(schRowIndex, guz.pos("코드", True, True)).Text)
-            gus = Fp거래처S.Cells(schRowIndex, guz.pos("업장코드", True, True)).Text
-            lb선택거래처.Text = Fp거래처S.Cells(schRowIndex, guz.pos("선택거래처", True, True)).Text
-            ' The connection stays open until here because gwk reuses it.
-            Call gwk(schRowIndex, HostConn)
+            m선택거래처코드 = CInt(Fp거래처S.Cells(schRowIndex, m거래처열.pos("코드", True, True)).Text)
+            m선택거래처명 = Fp거래처S.Cells(schRowIndex, m거래처열.pos("업장코드", True, True)).Text
+            lb선택거래처.Text = Fp거래처S.Cells(schRowIndex, m거래처열.pos("선택거래처", True, True)).Text
+            ' The connection stays open until here because F거래처세부표시 reuses it.
+            Call F거래처세부표시(schRowIndex, HostConn)
         Else
-            guq = 0
-            gus = ""
+            m선택거래처코드 = 0
+            m선택거래처명 = ""
             lb선택거래처.Text = "거래처선택"
         End If
         F에러리포트(Format(Now, "yyyy-MM-dd HH:mm:ss.FFF") & "-END", "초기화", False)

@@ -5,17 +5,17 @@ Partial Public Class DeskTop
 	''' Score built in steps of 100000, for example 300000 for a school trade whose special class
 	''' code is 2.
 	''' </summary>
-	Dim gvl As Integer
+	Dim m특수점수 As Integer
 	''' <summary>
 	''' True when the special trade class code is anything other than 1, 3 or 4.
 	''' </summary>
-	Dim gvm As Boolean
+	Dim m특수업종여부 As Boolean
 
 	''' <summary>
 	''' Fills the detail box for spread row rr. It reuses a caller's open cnHost, or opens one from
 	''' ConnStr, and always opens cn입찰 from HostConnStr.
 	''' </summary>
-	Private Sub gwk(ByVal rr As Integer, Optional ByVal cnHost As OleDb.OleDbConnection = Nothing)
+	Private Sub F거래처세부표시(ByVal rr As Integer, Optional ByVal cnHost As OleDb.OleDbConnection = Nothing)
 		Dim genres As ArrayList
 		Dim s특수업종 As String()
 		Dim sTmp As String
@@ -29,18 +29,18 @@ Partial Public Class DeskTop
 		' With no rows, everything is cleared and the method exits before any connection is
 		' opened.
 		If Fp거래처S.RowCount = 0 Then
-			guq = 0
+			m선택거래처코드 = 0
 			Me.lb선택거래처.Text = ""
 			Me.tb거래처정보.Text = ""
 			Me.lb서비스내역.Text = "거래처가선택되지않았습니다.선택하십시요."
 			Me.lb서비스내역.ForeColor = System.Drawing.Color.Black
 			Exit Sub
 		End If
-		guq = CInt(Me.Fp거래처S.Cells(rr, guz.pos("거래처코드", True, True)).Text)
+		m선택거래처코드 = CInt(Me.Fp거래처S.Cells(rr, m거래처열.pos("거래처코드", True, True)).Text)
 		' The code is also published to config so other screens can see the selection.
-		config.xDeskTop거래처코드 = guq
-		gus = Me.Fp거래처S.Cells(rr, guz.pos("거래처명", True, True)).Text
-		gzx(guq, Me.Fp거래처S.Cells(rr, guz.pos("거래처명", True, True)).Text)
+		config.xDeskTop거래처코드 = m선택거래처코드
+		m선택거래처명 = Me.Fp거래처S.Cells(rr, m거래처열.pos("거래처명", True, True)).Text
+		F최근검색추가(m선택거래처코드, Me.Fp거래처S.Cells(rr, m거래처열.pos("거래처명", True, True)).Text)
 
 		Me.Cursor = Cursors.WaitCursor
 		cn입찰 = New OleDb.OleDbConnection(HostConnStr)
@@ -58,14 +58,14 @@ Partial Public Class DeskTop
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "거래처 in spreadsheet changed", "DeskTop.정보표시()", False)
 		' The integer code is concatenated into the SQL. If no row comes back, the detail text
 		' keeps its previous contents, but sub최근거래읽기 and J계산서 still run.
-		daTmp = New OleDb.OleDbDataAdapter("SELECT * FROM 거래처 WHERE 거래처코드=" & guq, cnHost)
+		daTmp = New OleDb.OleDbDataAdapter("SELECT * FROM 거래처 WHERE 거래처코드=" & m선택거래처코드, cnHost)
 		dt입찰 = New DataTable
 		daTmp.Fill(dt입찰)
 		If dt입찰.Rows.Count > 0 Then
 			With dt입찰.Rows(0)
 				Me.lb선택거래처.Text = NullToStr(.Item("거래처명"))
 				' The score is reset here, so it only reflects the customer just read.
-				gvl = 100000
+				m특수점수 = 100000
 				s업종 = NullToStr(.Item("업종"))
 				tb거래처비고.Text = NullToStr(.Item("비고"))
 				' A remark starting with "*" is shown in red to draw attention.
@@ -74,7 +74,7 @@ Partial Public Class DeskTop
 				Else
 					tb거래처비고.ForeColor = System.Drawing.SystemColors.ControlText
 				End If
-				Me.tb거래처정보.Text = "거래처코드:" & guq & " / 업종:" & s업종 & vbCrLf & _
+				Me.tb거래처정보.Text = "거래처코드:" & m선택거래처코드 & " / 업종:" & s업종 & vbCrLf & _
 										 "대표자:" & NullToStr(.Item("대표자")) & " / 전화:" & NullToStr(.Item("전화"))
 				' When 지역, 구 and 동 are all blank this is just two spaces, which Trim turns into ""
 				' so the line is skipped.
@@ -92,13 +92,13 @@ Partial Public Class DeskTop
 				' drAT returns a position above 0 on a match; uppercasing makes the SCHOOL check
 				' case-insensitive.
 				If (drAT("초등학교", s업종, False) > 0) OrElse (drAT("SCHOOL", s업종.ToUpper, False) > 0) Then
-					gvl = gvl + 100000
+					m특수점수 = m특수점수 + 100000
 				End If
 				If CDbl(s특수업종(3)) = 1 OrElse CDbl(s특수업종(3)) = 3 OrElse CDbl(s특수업종(3)) = 4 Then
-					gvm = False
+					m특수업종여부 = False
 				Else
-					gvm = True
-					gvl = gvl + 100000
+					m특수업종여부 = True
+					m특수점수 = m특수점수 + 100000
 				End If
 				F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "before reading 입찰테이블, 거래처별입찰내역", "DeskTop.vb, 정보표시", False)
 
@@ -134,7 +134,7 @@ Partial Public Class DeskTop
 			End With
 		End If
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "업무정보(징구업무()) in DeskTop.vb starting...", "DeskTop.vb, 정보표시", False)
-		sub최근거래읽기(cnHost, guq, rr)
+		sub최근거래읽기(cnHost, m선택거래처코드, rr)
 		F에러리포트(Format(Now(), "yyyy-MM-dd HH:mm:ss") & "거래처의입찰정보(changeBids())를 fp입찰S에 보이기 in DeskTop.vb starting...", "DeskTop.vb, 정보표시", False)
 
 		' 입찰내역 보이기 시작.

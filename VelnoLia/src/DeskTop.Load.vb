@@ -2,10 +2,10 @@ Partial Public Class DeskTop
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' guw holds the layout string to compare against when closing, and guy names the setting that
+    ''' m화면배치 holds the layout string to compare against when closing, and guy names the setting that
     ''' cfg writes it under.
     ''' </summary>
-    Dim guw As String, guy As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("DeskTop.guy")
+    Dim m화면배치 As String, guy As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("DeskTop.guy")
 
     Private Sub DeskTop_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If xID = "galvevel" Then Me.Close()
@@ -72,8 +72,8 @@ Partial Public Class DeskTop
 
         T &= StrIF(ctm통화기록표시.Checked, "1", "0")
 
-        ' The setting is written only when the layout differs from guw.
-        If guw <> T Then
+        ' The setting is written only when the layout differs from m화면배치.
+        If m화면배치 <> T Then
             cfg(guy, T)
         End If
 

@@ -4,7 +4,7 @@ Partial Public Class DeskTop
 
 	Inherits System.Windows.Forms.Form
 
-    Dim gvc As fp유틸 '전표
+    Dim m용지목록열 As fp유틸 '전표
 
     Private Sub ctm직원용업데이트_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm직원용업데이트.Click
         Try
@@ -180,14 +180,14 @@ Partial Public Class DeskTop
 
     Private Sub ctm공급받는자패스워드_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm공급받는자패스워드.Click
         Cursor = Cursors.WaitCursor
-        Dim a공급받는자패스워드 As New eTaxBuy(Me.guq)
+        Dim a공급받는자패스워드 As New eTaxBuy(Me.m선택거래처코드)
         util.F독립폼관리(a공급받는자패스워드, "", False, False)
         Cursor = Cursors.Arrow
     End Sub
 
     Private Sub ctm소프트키인증ASP임대_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm소프트키인증ASP임대.Click
         Cursor = Cursors.WaitCursor
-        util.F독립폼관리(New DeskAspPermit(guq), "", False, False)
+        util.F독립폼관리(New DeskAspPermit(m선택거래처코드), "", False, False)
         Cursor = Cursors.Arrow
     End Sub
 
@@ -210,7 +210,7 @@ Partial Public Class DeskTop
         f등록정보.ShowDialog()
         If f등록정보.vipAutokey > 0 Then
             Dim Merr As String = ""
-            Dim ii As Boolean = UtilWebService.NoneQryHome("UPDATE CUSTOMERENO SET JPREGINFO_END2=" & Me.guq & " WHERE AUTOKEY=" & f등록정보.vipAutokey, Merr)
+            Dim ii As Boolean = UtilWebService.NoneQryHome("UPDATE CUSTOMERENO SET JPREGINFO_END2=" & Me.m선택거래처코드 & " WHERE AUTOKEY=" & f등록정보.vipAutokey, Merr)
             If ii = False Then MsgBox(Merr, MsgBoxStyle.Critical, "") : Exit Sub
 
             Fp거래처_Activate(Nothing)
@@ -319,10 +319,10 @@ Partial Public Class DeskTop
         If Fp거래처S.RowCount = 0 Then Exit Sub
         Dim f As Form
         Dim ROW As Integer = Fp거래처S.ActiveRowIndex
-        guq = CInt(Fp거래처S.Cells(ROW, guz.pos("번호", True, True)).Value)
+        m선택거래처코드 = CInt(Fp거래처S.Cells(ROW, m거래처열.pos("번호", True, True)).Value)
         f = menuGO.F폼존재("TIOSHEET", "[" & ILUTIL.aComKind원본(2) & "]")
         If f Is Nothing Then
-            f = New TIOSHEET(3, guq)
+            f = New TIOSHEET(3, m선택거래처코드)
         End If
         If util.cfg숫자("화면설정", "독립창", "") = 0 Then
             f.MdiParent = n메인폼
@@ -342,7 +342,7 @@ Partial Public Class DeskTop
         Dim ROW As Integer = Fp용지S.ActiveRowIndex
         If Fp용지S.RowCount = 0 Then Exit Sub
         Dim Mstr As String
-        Mstr = Fp용지S.Cells(ROW, gvc.pos("송장번호", True, True)).Text
+        Mstr = Fp용지S.Cells(ROW, m용지목록열.pos("송장번호", True, True)).Text
         If Mstr.Trim = "" Then Exit Sub
         Dim Mkey As String
         Mkey = "sCourse=0" & "&" & _
@@ -355,7 +355,7 @@ Partial Public Class DeskTop
 
         If Fp용지S.RowCount = 0 Then Exit Sub
         Dim Mstr As String
-        Mstr = Fp용지S.Cells(ROW, gvc.pos("송장번호", True, True)).Text
+        Mstr = Fp용지S.Cells(ROW, m용지목록열.pos("송장번호", True, True)).Text
         If Mstr.Trim = "" Then
             ctm송장조회.Enabled = False
         Else

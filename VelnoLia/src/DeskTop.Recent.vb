@@ -380,7 +380,7 @@ Partial Public Class DeskTop
         Nr = e.Row
 
         ' Details load for both left and right clicks.
-        Me.gwk(Nr, Nothing)
+        Me.F거래처세부표시(Nr, Nothing)
 
         If e.Button = MouseButtons.Right Then
             ' A right click also moves the active cell and selection to column 0 of the clicked

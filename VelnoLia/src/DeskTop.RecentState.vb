@@ -11,6 +11,6 @@ Partial Public Class DeskTop
     Dim m특별등급 As Boolean
     Dim dt메신저 As DataTable
 
-    ' The layout setting read at Load from position 19 of guw.
-    Dim guv As String
+    ' The layout setting read at Load from position 19 of m화면배치.
+    Dim m화면배치나머지 As String
 End Class

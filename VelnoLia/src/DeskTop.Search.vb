@@ -1,14 +1,14 @@
 Partial Public Class DeskTop
     Inherits System.Windows.Forms.Form
 
-    Private gup As Boolean
+    Private m초기설정완료 As Boolean
     ''' <summary>
-    ''' Ignores the selection change unless gup is True. Otherwise it appends the chosen phrase and
+    ''' Ignores the selection change unless m초기설정완료 is True. Otherwise it appends the chosen phrase and
     ''' a tab to the service notes. The caret is placed at Length - 1, just before that tab: text
     ''' "abc" plus phrase "x" gives "abcx" followed by a tab, length 5, so the caret sits at 4.
     ''' </summary>
-    Private Sub gvw(ByVal sender As Object, ByVal e As EventArgs) Handles cb단답형.SelectedIndexChanged
-        If gup Then
+    Private Sub cb단답형_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cb단답형.SelectedIndexChanged
+        If m초기설정완료 Then
         Else
             Exit Sub
         End If
@@ -22,30 +22,30 @@ Partial Public Class DeskTop
     End Sub
 
     ''' <summary>
-    ''' Holds the 글번호 of the row gvx selected, taken from the grid cell text; it is reset to 0 when
+    ''' Holds the 글번호 of the row F거래처검색 selected, taken from the grid cell text; it is reset to 0 when
     ''' a search finds nothing.
     ''' </summary>
-    Private guq As Integer
+    Private m선택거래처코드 As Integer
     ''' <summary>
-    ''' Holds the 거래처 name of the row gvx selected; it is empty when no row was found.
+    ''' Holds the 거래처 name of the row F거래처검색 selected; it is empty when no row was found.
     ''' </summary>
-    Private gus As String
+    Private m선택거래처명 As String
 
     ''' <summary>
-    ''' A name to reselect after the next search. Together with guu, it is compared against the 거래처
+    ''' A name to reselect after the next search. Together with m재선택유형, it is compared against the 거래처
     ''' column and cleared once a search returns rows.
     ''' </summary>
-    Private gut As String
-    Private guu As String
+    Private m재선택거래처 As String
+    Private m재선택유형 As String
 
-    Dim guz As fp유틸
+    Dim m거래처열 As fp유틸
     ''' <summary>
     ''' Searches active accounts (사용중지 null or 0) and rebuilds the grid. The search key comes from
     ''' the optional id, keyword and registration number, or from the search box. It then selects
-    ''' one row and passes it to gwk while the connection is still open. An empty search that also
+    ''' one row and passes it to F거래처세부표시 while the connection is still open. An empty search that also
     ''' has no id returns early and leaves the grid unchanged.
     ''' </summary>
-    Private Sub gvx(Optional ByVal nUid As Integer = 0, Optional ByVal sKeyword As String = "", Optional ByVal sRegNo As String = "")
+    Private Sub F거래처검색(Optional ByVal nUid As Integer = 0, Optional ByVal sKeyword As String = "", Optional ByVal sRegNo As String = "")
         Me.Text = " 거래처 검색 [ " & tb거래처검색.Text
         Dim daR As OleDb.OleDbDataAdapter
         Dim conn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
@@ -75,8 +75,8 @@ Partial Public Class DeskTop
             End If
 
 
-            gzx(0, strN)
-            ' Single quotes are doubled after gzx has been given the unescaped text. This keeps
+            F최근검색추가(0, strN)
+            ' Single quotes are doubled after F최근검색추가 has been given the unescaped text. This keeps
             ' the quote from ending the SQL string literal.
             strN = strN.Replace("'", "''")
             sRegNo = sRegNo.Replace("'", "''")
@@ -156,7 +156,7 @@ Partial Public Class DeskTop
                 sQuery = " AND 글번호 = " & CStr(nUid)
             Else
 
-                gzx(0, strN)
+                F최근검색추가(0, strN)
                 strN = Replace(strN, "'", "''")
                 strD = Replace(strD, "'", "''")
 
@@ -224,61 +224,61 @@ Partial Public Class DeskTop
 
                 ' A row whose 글번호 is null or 0 gets a star in the 거래처명 column; the account name
                 ' itself goes to the 거래처 column.
-                Fp거래처S.Cells(iR, guz.pos("거래처명", True, True)).Text = util.StrIF(nDrr = 0, "★", "")
-                Fp거래처S.Cells(iR, guz.pos("글번호", True, True)).Text = .Item("글번호")
-                Fp거래처S.Cells(iR, guz.pos("거래처", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처명", True, True)).Text = util.StrIF(nDrr = 0, "★", "")
+                Fp거래처S.Cells(iR, m거래처열.pos("글번호", True, True)).Text = .Item("글번호")
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처", True, True)).Text =
                     util.NullToStr(.Item("거래처명"))
-                Fp거래처S.Cells(iR, guz.pos("거래처TEL", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처TEL", True, True)).Text =
                     util.NullToStr(.Item("거래처TEL"))
 
-                Fp거래처S.Cells(iR, guz.pos("거래처REG", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처REG", True, True)).Text =
                     util.NullToStr(.Item("거래처REG"))
-                Fp거래처S.Cells(iR, guz.pos("거래처대표", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처대표", True, True)).Text =
                     util.NullToStr(.Item("담당"))
 
-                Fp거래처S.Cells(iR, guz.pos("거래처weB", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처weB", True, True)).Text =
                     util.NullToStr(.Item("홈페이지"))
-                Fp거래처S.Cells(iR, guz.pos("거래처Ftp_Id", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처Ftp_Id", True, True)).Text =
                     util.NullToStr(.Item("ID"))
-                Fp거래처S.Cells(iR, guz.pos("거래처HandPhone", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처HandPhone", True, True)).Text =
                     util.NullToStr(.Item("핸드폰"))
-                Fp거래처S.Cells(iR, guz.pos("거래처Email", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("거래처Email", True, True)).Text =
                     util.NullToStr(.Item("EMAIL"))
 
-                Fp거래처S.Cells(iR, guz.pos("조회비고", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("조회비고", True, True)).Text =
                     util.NullToStr(.Item("조회비고"))
 
-                Fp거래처S.Cells(iR, guz.pos("담당자", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("담당자", True, True)).Text =
                     util.NullToStr(.Item("직급"))
-                Fp거래처S.Cells(iR, guz.pos("주소", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("주소", True, True)).Text =
                     util.NullToStr(.Item("주소"))
 
-                Fp거래처S.Cells(iR, guz.pos("계산서사업자명", True, True)).Text =
+                Fp거래처S.Cells(iR, m거래처열.pos("계산서사업자명", True, True)).Text =
                     util.NullToStr(.Item("계산서사업자명"))
 
             End With
         Next iR
 
-        ' The active row defaults to 0. A name match against gut or guu replaces it, and a 글번호
+        ' The active row defaults to 0. A name match against m재선택거래처 or m재선택유형 replaces it, and a 글번호
         ' match with nUid is checked last, so it overrides the name match.
         If Fp거래처S.RowCount > 0 Then
             Dim nAct As Integer
             nAct = 0
-            If Me.gut.Trim.Length > 0 Then
+            If Me.m재선택거래처.Trim.Length > 0 Then
                 For i = 0 To Fp거래처S.RowCount - 1
-                    If Fp거래처S.Cells(i, guz.pos("거래처", True, True)).Text = Me.gut _
-                    Or (Me.guu.Trim.Length > 0 _
-                    And Fp거래처S.Cells(i, guz.pos("거래처", True, True)).Text = Me.guu) Then
+                    If Fp거래처S.Cells(i, m거래처열.pos("거래처", True, True)).Text = Me.m재선택거래처 _
+                    Or (Me.m재선택유형.Trim.Length > 0 _
+                    And Fp거래처S.Cells(i, m거래처열.pos("거래처", True, True)).Text = Me.m재선택유형) Then
                         nAct = i
                         Exit For
                     End If
                 Next
-                Me.gut = ""
-                Me.guu = ""
+                Me.m재선택거래처 = ""
+                Me.m재선택유형 = ""
             End If
             If nUid > 0 Then
                 For i = 0 To Fp거래처S.RowCount - 1
-                    If util.drVAL(Fp거래처S.Cells(i, guz.pos("글번호", True, True)).Text, True) = nUid Then
+                    If util.drVAL(Fp거래처S.Cells(i, m거래처열.pos("글번호", True, True)).Text, True) = nUid Then
                         nAct = i
                         Exit For
                     End If
@@ -293,18 +293,18 @@ Partial Public Class DeskTop
 
             ' The selected id is read back from the grid text and converted to an Integer on
             ' assignment.
-            Me.guq = Fp거래처S.Cells(nAct, guz.pos("글번호", True, True)).Text
-            Me.gus = Fp거래처S.Cells(nAct, guz.pos("거래처", True, True)).Text
-            lb선택거래처.Text = Fp거래처S.Cells(nAct, guz.pos("거래처", True, True)).Text
+            Me.m선택거래처코드 = Fp거래처S.Cells(nAct, m거래처열.pos("글번호", True, True)).Text
+            Me.m선택거래처명 = Fp거래처S.Cells(nAct, m거래처열.pos("거래처", True, True)).Text
+            lb선택거래처.Text = Fp거래처S.Cells(nAct, m거래처열.pos("거래처", True, True)).Text
 
-            ' gwk receives the connection before it is closed below, so it must not be moved after
+            ' F거래처세부표시 receives the connection before it is closed below, so it must not be moved after
             ' conn.Close.
-            gwk(nAct, conn)
+            F거래처세부표시(nAct, conn)
         Else
             ' When no row matched, the selection is cleared and the label marks the entry as a new
             ' account.
-            Me.guq = 0
-            Me.gus = ""
+            Me.m선택거래처코드 = 0
+            Me.m선택거래처명 = ""
             lb선택거래처.Text = "☆신규 거래처"
         End If
 

@@ -9,7 +9,7 @@ Partial Public Class DeskTop
 
     Inherits System.Windows.Forms.Form
 
-    Private gvp As New System.Collections.ArrayList
+    Private m최근검색메뉴 As New System.Collections.ArrayList
 
     Private Sub bt전표삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전표삭제.Click
         Call ctm최근내역삭제_Click(sender, e)
@@ -51,18 +51,18 @@ Partial Public Class DeskTop
 
         Dim KEY거래처코드 As Integer = drVAL(sender.Tag, True) '입력된 거래처(KEY)
 
-        ' A Tag that yields a code above zero goes straight to gvx, and the search box is left as
+        ' A Tag that yields a code above zero goes straight to F거래처검색, and the search box is left as
         ' it is.
         If KEY거래처코드 > 0 Then
-            Call gvx(KEY거래처코드, "", "")
+            Call F거래처검색(KEY거래처코드, "", "")
         Else
 
             '"숫자 * 검색어" 구성된 tag에서 숫자( 6 ) + 구분자( "*" ) 제거
             Me.tb거래처검색.Text = SUBS(sender.Text, 8, 10000000)
 
             ' Six digits plus "*" take seven characters, so text from position 8 is just the
-            ' search word: "000123*Acme" puts "Acme" in the box, and gvx then gets 0.
-            Call gvx(0, "", "")
+            ' search word: "000123*Acme" puts "Acme" in the box, and F거래처검색 then gets 0.
+            Call F거래처검색(0, "", "")
 
         End If
 
@@ -72,7 +72,7 @@ Partial Public Class DeskTop
     ''' Does nothing without the "V" permission, or when the same tag is already first, so repeated
     ''' searches for one customer don't fill the list.
     ''' </summary>
-    Private Sub gzx(ByVal p거래처코드 As Integer, ByVal p거래처상호 As String)
+    Private Sub F최근검색추가(ByVal p거래처코드 As Integer, ByVal p거래처상호 As String)
 
         If 권한확인("V") = False Then Exit Sub
 
@@ -89,7 +89,7 @@ Partial Public Class DeskTop
         ' slot 0 into every slot. The old text of slot 19 is dropped, which caps the list at
         ' twenty.
         For nLoop = 19 To 1 Step -1
-            gvp(nLoop).Text = gvp(nLoop - 1).Text
+            m최근검색메뉴(nLoop).Text = m최근검색메뉴(nLoop - 1).Text
         Next
 
         ctm최근검색1.Text = StrTAG
@@ -98,7 +98,7 @@ Partial Public Class DeskTop
         ' All twenty texts, empty ones included, get a trailing "│", so the saved value always has
         ' twenty separators and keeps the slot order.
         For nLoop = 0 To 19
-            sssTAG = sssTAG & gvp(nLoop).Text & "│"
+            sssTAG = sssTAG & m최근검색메뉴(nLoop).Text & "│"
         Next
         cfg("최근검색처", sssTAG)
 
@@ -270,8 +270,8 @@ Partial Public Class DeskTop
 
         If 권한확인("V") = True Then
 
-            ' guq must be nonzero, although the sync key is config.svCOMPNO rather than guq.
-            If Me.guq = 0 Then Exit Sub
+            ' m선택거래처코드 must be nonzero, although the sync key is config.svCOMPNO rather than m선택거래처코드.
+            If Me.m선택거래처코드 = 0 Then Exit Sub
 
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
@@ -297,8 +297,8 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub ck사업번호_CheckedChanged(sender As Object, e As System.EventArgs) Handles ck사업번호.CheckedChanged
-        ' When gup is False, checkbox changes do nothing; otherwise 접수현황_가져오기 opens its own connection.
-        If Not gup Then Exit Sub
+        ' When m초기설정완료 is False, checkbox changes do nothing; otherwise 접수현황_가져오기 opens its own connection.
+        If Not m초기설정완료 Then Exit Sub
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call 접수현황_가져오기(Nothing)
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
@@ -312,16 +312,16 @@ Partial Public Class DeskTop
 
     Private Sub bt교육_Click(sender As Object, e As System.EventArgs) Handles bt교육.Click
         Cursor = Cursors.WaitCursor
-        ' Both training handlers open Desk교육관리 for guq and differ only in the last argument: 25
+        ' Both training handlers open Desk교육관리 for m선택거래처코드 and differ only in the last argument: 25
         ' here, 30 below.
-        Call F독립폼관리(New Desk교육관리(Me.guq, "", 25), "", False, False)
+        Call F독립폼관리(New Desk교육관리(Me.m선택거래처코드, "", 25), "", False, False)
         Cursor = Cursors.Arrow
 
     End Sub
 
     Private Sub bt교육30일_Click(sender As Object, e As System.EventArgs) Handles ctm대구정기교육관리.Click
         Me.Cursor = Cursors.WaitCursor
-        Call F독립폼관리(New Desk교육관리(Me.guq, "", 30), "", False, False)
+        Call F독립폼관리(New Desk교육관리(Me.m선택거래처코드, "", 30), "", False, False)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -333,9 +333,9 @@ Partial Public Class DeskTop
 
     Private Sub ctm프로젝트관리개발부_Click(sender As Object, e As System.EventArgs) Handles ctm프로젝트관리개발부.Click
 
-        ' gvf goes after "#" as Base64 of its UTF-8 bytes, so it travels as the page fragment; the
+        ' m고정영업명 goes after "#" as Base64 of its UTF-8 bytes, so it travels as the page fragment; the
         ' three project items differ only in the page name.
-        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Me.gvf)
+        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Me.m고정영업명)
         Dim Str인코딩 As String = Convert.ToBase64String(bytes)
         Dim sWebAddr As String = "http://dee.example/devmain.ftp#" & Str인코딩
 
@@ -345,7 +345,7 @@ Partial Public Class DeskTop
 
     Private Sub ctm프로젝트관리고객지원부_Click(sender As Object, e As System.EventArgs) Handles ctm프로젝트관리고객지원부.Click
 
-        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Me.gvf)
+        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Me.m고정영업명)
         Dim Str인코딩 As String = Convert.ToBase64String(bytes)
         Dim sWebAddr As String = "http://dee.example/csmain.ftp#" & Str인코딩
 
@@ -355,7 +355,7 @@ Partial Public Class DeskTop
 
     Private Sub ctm프로젝트관리기술영업부_Click(sender As Object, e As System.EventArgs) Handles ctm프로젝트관리기술영업부.Click
 
-        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Me.gvf)
+        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Me.m고정영업명)
         Dim Str인코딩 As String = Convert.ToBase64String(bytes)
         Dim sWebAddr As String = "http://dee.example/tsmain.ftp#" & Str인코딩
 
@@ -367,13 +367,13 @@ Partial Public Class DeskTop
         If Fp거래처S.RowCount = 0 Then Exit Sub
 
         Dim 현재행 As Integer = Fp거래처S.ActiveRowIndex
-        ' guz.pos finds the 거래처코드 column, and the code in the active row replaces guq before 포인트관리
+        ' m거래처열.pos finds the 거래처코드 column, and the code in the active row replaces m선택거래처코드 before 포인트관리
         ' opens modally for it.
-        Me.guq = Me.Fp거래처S.Cells(현재행, Me.guz.pos("거래처코드", True, True)).Value
+        Me.m선택거래처코드 = Me.Fp거래처S.Cells(현재행, Me.m거래처열.pos("거래처코드", True, True)).Value
 
         Dim frm As New 포인트관리
         frm.Text = "포인트관리 - " & Me.lb선택거래처.Text & "계약현황표"
-        frm.p거래처코드 = Me.guq
+        frm.p거래처코드 = Me.m선택거래처코드
         frm.ShowDialog()
 
     End Sub
@@ -387,7 +387,7 @@ Partial Public Class DeskTop
         GUR = New GuraeGet("", 0, 0, 0)
 
         ' FormCall gets the search text twice. A result of zero or less skips the confirm step,
-        ' but gvx still gets that number.
+        ' but F거래처검색 still gets that number.
         Dim 거래처번호 As Integer = GUR.FormCall(Me.tb거래처검색.Text, Me.tb거래처검색.Text)
 
         If 거래처번호 > 0 Then
@@ -396,11 +396,11 @@ Partial Public Class DeskTop
             GUR.IS신규추가모드 = False
             GUR.Confirm()
 
-            ' OK saves the record and makes it guq. Any other result moves XBROW to that customer
-            ' and returns without calling gvx.
+            ' OK saves the record and makes it m선택거래처코드. Any other result moves XBROW to that customer
+            ' and returns without calling F거래처검색.
             If GUR.DialogResult = System.Windows.Forms.DialogResult.OK Then
                 GUR.Save()
-                Me.guq = 거래처번호
+                Me.m선택거래처코드 = 거래처번호
             Else
                 GUR = New XBROW("", True, "", "")
                 GUR.바로전홈으로이동 = True
@@ -409,7 +409,7 @@ Partial Public Class DeskTop
             End If
 
         End If
-        Call gvx(거래처번호, "", "")
+        Call F거래처검색(거래처번호, "", "")
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
 

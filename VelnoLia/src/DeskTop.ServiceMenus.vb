@@ -14,17 +14,17 @@ Partial Public Class DeskTop
         If Fp거래처S.RowCount = 0 Then Exit Sub
         Dim dkrow = Fp거래처S.ActiveRowIndex
 
-        ' The value is read from the column that guz.pos resolves for the receipt-number field and
-        ' is converted implicitly to Integer when it is stored in guq, which the quote handler
+        ' The value is read from the column that m거래처열.pos resolves for the receipt-number field and
+        ' is converted implicitly to Integer when it is stored in m선택거래처코드, which the quote handler
         ' also overwrites.
-        guq = Fp거래처S.Cells(dkrow, guz.pos(EiInter.접수번호, True, True)).Value
+        m선택거래처코드 = Fp거래처S.Cells(dkrow, m거래처열.pos(EiInter.접수번호, True, True)).Value
 
         Dim tbTemp1 As DataTable = New DataTable
         Dim oleConn As New OleDbConnection(config.ConnStr)
 
         Dim sql As String = "SELECT 개통.*, 계약.* " &
                 "FROM 개통, 계약 " &
-                "where 개통.계약번호 = 계약.ID and 개통.접수번호=" & guq
+                "where 개통.계약번호 = 계약.ID and 개통.접수번호=" & m선택거래처코드
         Dim da As New OleDbDataAdapter(sql, oleConn)
         da.Fill(tbTemp1)
 
@@ -95,11 +95,11 @@ Partial Public Class DeskTop
 
         Dim dkrow = Fp거래처S.ActiveRowIndex
 
-        guq = Fp거래처S.Cells(dkrow, guz.pos(EiInter.접수번호, True, True)).Value
+        m선택거래처코드 = Fp거래처S.Cells(dkrow, m거래처열.pos(EiInter.접수번호, True, True)).Value
         ' An already open quote sheet is reused and is only constructed with 6 and the receipt
         ' number when none is found.
         frmTemp = menuGO.F폼존재("TIOSHEET", "TIOSHEET" & ILUTIL.aComKind원본(5) & "]")
-        If frmTemp Is Nothing Then frmTemp = New TIOSHEET(6, guq)
+        If frmTemp Is Nothing Then frmTemp = New TIOSHEET(6, m선택거래처코드)
 
         ' The form is made an MDI child of the main form only when the XVIPDB setting reads 0.
         If util.cfg숫자("XVIPDB", "0", "") = 0 Then frmTemp.MdiParent = config.n메인폼
@@ -125,7 +125,7 @@ Partial Public Class DeskTop
         If Fp거래처S.RowCount = 0 Then Exit Sub
 
         Dim drow = Fp거래처S.ActiveRowIndex
-        Dim 지점 As String = Fp거래처S.Cells(drow, guz.pos(EiInter.사무소, True, True)).Text
+        Dim 지점 As String = Fp거래처S.Cells(drow, m거래처열.pos(EiInter.사무소, True, True)).Text
 
         ' The whole argument is passed through FEncry.F암호걸기 before launch, and it carries
         ' config.xID and the row's office text.

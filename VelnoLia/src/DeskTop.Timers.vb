@@ -9,21 +9,21 @@ Imports System.Text
 Partial Public Class DeskTop
     Inherits System.Windows.Forms.Form
 
-    Dim gvf As String
+    Dim m고정영업명 As String
     ''' <summary>
     ''' Key of the selected staff member; it goes straight into the SAUPWON query, and 0 makes both
     ''' staff handlers stop with a prompt.
     ''' </summary>
-    Dim gvk As Integer
+    Dim m선택직원키 As Integer
     ''' <summary>
     ''' Font the status bar switches to when the wait queue backs up or config.x상담창_대기(3) is above
     ''' zero; Nothing restores the default font.
     ''' </summary>
-    Dim gvn As Font
+    Dim m대기글꼴 As Font
     ''' <summary>
     ''' Splitter distance that Timer_50ms_Tick applies once.
     ''' </summary>
-    Dim gvo As Integer
+    Dim m분할위치 As Integer
 
     ''' <summary>
     ''' Edits the selected staff row's MAC and MAC_NEW lists using the address in config.xMAC복사(2).
@@ -36,7 +36,7 @@ Partial Public Class DeskTop
         Else
             ' Needs a selected staff member and a copied address that is exactly 12 characters
             ' after trimming; otherwise the user is told to copy it first.
-            If gvk = 0 OrElse config.xMAC복사(2).Trim.Length <> 12 Then
+            If m선택직원키 = 0 OrElse config.xMAC복사(2).Trim.Length <> 12 Then
                 util.SIGN("맥어드레스 복사후 클릭", 2, "", True, False, True)
                 Exit Sub
             End If
@@ -53,7 +53,7 @@ Partial Public Class DeskTop
             Dim spMAC As String
             Dim spMAC_OLD, spMAC_NEW As String
             Dim qq As Integer
-            sp직원 = "SELECT * FROM SAUPWON WHERE PERSON_NAME = " & gvk
+            sp직원 = "SELECT * FROM SAUPWON WHERE PERSON_NAME = " & m선택직원키
             bDA = New OleDbDataAdapter(sp직원, spConn)
             bDT = New DataTable
             ' The command builder supplies the UPDATE command that bDA.Update uses below; without
@@ -99,22 +99,22 @@ Partial Public Class DeskTop
             ' Raises a shared flag after the save so other code reading config.is보조메신저_저장OK can
             ' react.
             config.is보조메신저_저장OK = True
-            ' Calls gwk on the active customer row again so the grid shows the saved values.
+            ' Calls F거래처세부표시 on the active customer row again so the grid shows the saved values.
             qq = Fp거래처S.ActiveRowIndex
-            gwk(qq, Nothing)
+            F거래처세부표시(qq, Nothing)
         End If
     End Sub
 
     ''' <summary>
     ''' Sets NIC to 0 on the selected staff member's SAUPWON row after confirmation. It uses the
-    ''' same load, edit and Update steps as F맥갱신, then refreshes the active row through gwk.
+    ''' same load, edit and Update steps as F맥갱신, then refreshes the active row through F거래처세부표시.
     ''' </summary>
     Private Sub ctm닷넷등록정보삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm닷넷등록정보삭제.Click
 
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(3092) Then
 
         Else
-            If gvk = 0 Then
+            If m선택직원키 = 0 Then
                 util.SIGN("해당직원 선택후 클릭", 2, "", True, False, True)
                 Exit Sub
             End If
@@ -129,7 +129,7 @@ Partial Public Class DeskTop
             Dim bCB As OleDbCommandBuilder
             Dim bDV As DataView
             Dim qq As Integer
-            sp직원 = "SELECT * FROM SAUPWON WHERE PERSON_NAME = " & gvk
+            sp직원 = "SELECT * FROM SAUPWON WHERE PERSON_NAME = " & m선택직원키
             bDA = New OleDbDataAdapter(sp직원, spConn)
             bDT = New DataTable
             bCB = New OleDbCommandBuilder(bDA)
@@ -143,7 +143,7 @@ Partial Public Class DeskTop
             bDV(0)("NIC") = 0
             bDA.Update(bDT)
             qq = Fp거래처S.ActiveRowIndex
-            gwk(qq, Nothing)
+            F거래처세부표시(qq, Nothing)
         End If
     End Sub
 
@@ -162,9 +162,9 @@ Partial Public Class DeskTop
         tb거래처검색.Focus()
         Timer_50ms.Enabled = False
         ' SplitterDistance throws when the value is outside the range the container allows. Errors
-        ' are swallowed, so a bad stored gvo keeps the current layout.
+        ' are swallowed, so a bad stored m분할위치 keeps the current layout.
         Try
-            SplitContainer1.SplitterDistance = gvo
+            SplitContainer1.SplitterDistance = m분할위치
         Catch ex As Exception
         End Try
     End Sub
@@ -176,36 +176,36 @@ Partial Public Class DeskTop
         ' windows leave in config and clears each one as it handles it, so each request is acted
         ' on once.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(3096) Then
-            If gup = False Then Exit Sub
+            If m초기설정완료 = False Then Exit Sub
             If config.x서비스_거래처REFRESH Then
                 config.x서비스_거래처REFRESH = False
                 ' Refresh requests are dropped when the grid is empty, because there is no active
                 ' row to reload.
-                If Fp거래처S.RowCount > 0 Then gwk(Fp거래처S.ActiveRowIndex, Nothing)
+                If Fp거래처S.RowCount > 0 Then F거래처세부표시(Fp거래처S.ActiveRowIndex, Nothing)
             End If
-            ' A name request fills the search box, sets gut and guu from config.xMAC복사(1) and (3),
-            ' and runs gvx. It exits straight away, so any waiting phone request is handled on a
+            ' A name request fills the search box, sets m재선택거래처 and m재선택유형 from config.xMAC복사(1) and (3),
+            ' and runs F거래처검색. It exits straight away, so any waiting phone request is handled on a
             ' later tick.
             If config.x상담창_상호검색 <> "" Then
                 tb거래처검색.Text = config.x상담창_상호검색
-                gut = config.xMAC복사(1)
-                guu = config.xMAC복사(3)
-                spSerialTEXT = "상호잠금 > " & tb거래처검색.Text & " / " & gut & "/" & guu
+                m재선택거래처 = config.xMAC복사(1)
+                m재선택유형 = config.xMAC복사(3)
+                spSerialTEXT = "상호잠금 > " & tb거래처검색.Text & " / " & m재선택거래처 & "/" & m재선택유형
                 config.x상담창_상호검색 = ""
-                gvx(0, gut, guu)
+                F거래처검색(0, m재선택거래처, m재선택유형)
                 Me.Text = spSerialTEXT
                 Me.Focus()
                 Exit Sub
             End If
             ' An empty first element means no phone request is waiting.
             If config.x상담창_전화검색(0) = "" Then Exit Sub
-            gut = config.x상담창_전화검색(0)
+            m재선택거래처 = config.x상담창_전화검색(0)
             ' The search runs for the "#SEARCH" marker or when tb서비스내역 is blank. Otherwise the
             ' request is cleared without a search.
             If config.x상담창_전화검색(0) = "#SEARCH" OrElse tb서비스내역.Text.Trim.Length = 0 Then
                 Dim is콜월에서검색눌렀을경우 = New String() {"", ""}
                 config.x상담창_전화검색 = is콜월에서검색눌렀을경우
-                gvx(0, gut, "")
+                F거래처검색(0, m재선택거래처, "")
             Else
                 Dim is콜월에서검색눌렀을경우 = New String() {"", ""}
                 config.x상담창_전화검색 = is콜월에서검색눌렀을경우
@@ -266,24 +266,24 @@ Partial Public Class DeskTop
             Me.StatusBarPanel2.Text = qou
             '< 콜드 큐 정보표시 END >
             If config.x상담창_대기(0) >= 10 Then  '10건정도 밀려 대기시 표시
-                Me.StatusBar1.Font = gvn
+                Me.StatusBar1.Font = m대기글꼴
                 Me.StatusBarPanel1.Text = ""
                 tb서비스내역.ForeColor = Color.Red
                 Fp품목S.DefaultStyle.ForeColor = Color.Red
             ElseIf config.x상담창_대기(1) + (config.x상담창_대기(2)) = 0 And config.xBUSY고객지원부 > 0 And config.xBUSY영업부 > 0 Then
                 Me.StatusBar1.Font = Nothing
-                Me.StatusBarPanel1.Text = gvf & "<<<<<<<<<<<<<<<<" & "고객지원부/영업부직원 모두 외출중입니다"
+                Me.StatusBarPanel1.Text = m고정영업명 & "<<<<<<<<<<<<<<<<" & "고객지원부/영업부직원 모두 외출중입니다"
                 Me.StatusBarPanel2.Text = "1"
             Else
                 tb서비스내역.ForeColor = Color.Black
                 Fp품목S.DefaultStyle.ForeColor = Color.Black
                 Me.StatusBar1.Font = Nothing
-                Me.StatusBarPanel1.Text = gvf & "<<<<<<<<<<<<<<<<"
+                Me.StatusBarPanel1.Text = m고정영업명 & "<<<<<<<<<<<<<<<<"
             End If
             ' A positive slot 3 overrides the panel 1 text chosen above with a blank and the large
             ' font.
             If config.x상담창_대기(3) > 0 Then
-                Me.StatusBar1.Font = gvn
+                Me.StatusBar1.Font = m대기글꼴
                 Me.StatusBarPanel1.Text = ""
             End If
             ' These department messages run last, so when either count is 0 they replace all
@@ -385,11 +385,11 @@ Partial Public Class DeskTop
         ' Runs only when the check returns True. It shows a code built from the selected
         ' customer's name and the server date, so the code changes each day.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(3108) Then
-            If guq = 0 Then
+            If m선택거래처코드 = 0 Then
                 util.SIGN("처리할 거래처의 자료가 없습니다", 2, "", True, False, True)
                 Exit Sub
             End If
-            Dim 고객사번호 As Integer = guq
+            Dim 고객사번호 As Integer = m선택거래처코드
             Dim spPass As String = ""
             Dim 상호 As String = CStr(DBUtil.GuraeRead("", 고객사번호, False, False))
             ' The server date from util.DTOC goes through util.STRT before it is appended to the
@@ -415,21 +415,21 @@ Partial Public Class DeskTop
             ' Runs the utility menu entry first. If a customer is selected, it queues an SMS
             ' request for that customer.
             menuGO.MainMenuExcuter(Initial.UTILMENU(1))
-            If guq > 0 Then
-                Dim sp거래처 As String = CStr(DBUtil.GuraeRead("", guq, False, False))
-                Dim sp전화 As String = CStr(DBUtil.GuraeRead("", guq, False, False))
-                Dim sp전화2 As String = CStr(DBUtil.GuraeRead("", guq, False, False))
+            If m선택거래처코드 > 0 Then
+                Dim sp거래처 As String = CStr(DBUtil.GuraeRead("", m선택거래처코드, False, False))
+                Dim sp전화 As String = CStr(DBUtil.GuraeRead("", m선택거래처코드, False, False))
+                Dim sp전화2 As String = CStr(DBUtil.GuraeRead("", m선택거래처코드, False, False))
                 ' The connection is opened only around the CUSTJAN_DATE call and closed right
                 ' after it.
                 Dim conn As New OleDbConnection(config.ConnStr)
                 conn.Open()
-                ' The sale type comes from CUSTJAN_DATE for today with -1 and guq. util.TRG is
+                ' The sale type comes from CUSTJAN_DATE for today with -1 and m선택거래처코드. util.TRG is
                 ' then applied with config.xxPICGUM, and the result is trimmed.
-                Dim sp판매형태 As String = util.TRG(MainUt.CUSTJAN_DATE(conn, util.DTOC(config.x서버시계, False, 0), -1, guq, 0D, 0D, False), config.xxPICGUM, "").Trim
+                Dim sp판매형태 As String = util.TRG(MainUt.CUSTJAN_DATE(conn, util.DTOC(config.x서버시계, False, 0), -1, m선택거래처코드, 0D, 0D, False), config.xxPICGUM, "").Trim
                 conn.Close()
                 ' The queued array has eight items: phone, name, sale type, three blanks, customer
                 ' number as text, and a second phone.
-                config.xSMS메시지.Add(New String() {sp전화, sp거래처, sp판매형태, "", "", "", CStr(guq), sp전화2})
+                config.xSMS메시지.Add(New String() {sp전화, sp거래처, sp판매형태, "", "", "", CStr(m선택거래처코드), sp전화2})
             End If
         End If
     End Sub

@@ -23,7 +23,7 @@ Partial Public Class DeskTop
         With Me
 
             ipos = Fp거래처S.ActiveRowIndex
-            iCuid = Fp거래처S.Cells(ipos, guz.pos("CUID", True, True)).Value
+            iCuid = Fp거래처S.Cells(ipos, m거래처열.pos("CUID", True, True)).Value
             .Cursor = Cursors.WaitCursor
             d7 = New OleDbConnection(config.ConnStr)
             d5 = New OleDbDataAdapter("SELECT * FROM PUSERG WHERE CUID = " & iCuid, d7)
@@ -59,7 +59,7 @@ Partial Public Class DeskTop
                 d8.ShowDialog()
                 If d8.DialogResult = DialogResult.OK Then
                     d8.F거래처적용()
-                    guq = iCuid
+                    m선택거래처코드 = iCuid
                 Else
                     d8 = New DeskPop.XBROW("PCUST", True, "", "")
                     d8.bPOP = True
@@ -70,7 +70,7 @@ Partial Public Class DeskTop
 
             End If
 
-            gvx(iCuid, "", "")
+            F거래처검색(iCuid, "", "")
 
             .Cursor = Cursors.Arrow
 
@@ -131,7 +131,7 @@ Partial Public Class DeskTop
 
     Private Sub ctmDB등록_Click(ByVal 보낸이 As Object, ByVal 이벤트정보 As EventArgs) Handles ctmDB등록.Click
         Me.Cursor = Cursors.WaitCursor
-        util.F독립폼관리(New DB등록(guq), "", False, False)
+        util.F독립폼관리(New DB등록(m선택거래처코드), "", False, False)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -173,7 +173,7 @@ Partial Public Class DeskTop
     End Sub
 
     Private Sub ctmQnA전체_Click(ByVal 보낸이 As Object, ByVal 이벤트정보 As EventArgs) Handles ctmQnA전체.Click
-        gxp(보낸이, 이벤트정보)
+        F전체QnA보기(보낸이, 이벤트정보)
     End Sub
 
     Private Sub ctmQnA선택거래처_Click(ByVal 보낸이 As Object, ByVal 이벤트정보 As EventArgs) Handles ctmQnA선택거래처.Click
@@ -232,11 +232,11 @@ Partial Public Class DeskTop
         Dim ipos As Integer
 
         ipos = Fp거래처S.ActiveRowIndex
-        guq = Fp거래처S.Cells(ipos, guz.pos("cuid", True, True)).Value
+        m선택거래처코드 = Fp거래처S.Cells(ipos, m거래처열.pos("cuid", True, True)).Value
 
         d9 = New OleDbConnection(config.ConnStr)
 
-        d5 = New OleDbDataAdapter("SELECT * FROM PUSERG WHERE CUID = " & guq, d9)
+        d5 = New OleDbDataAdapter("SELECT * FROM PUSERG WHERE CUID = " & m선택거래처코드, d9)
         xr = New DataTable
         d5.Fill(xr)
 

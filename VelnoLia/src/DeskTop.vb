@@ -237,7 +237,7 @@ Partial Public Class DeskTop : Inherits System.Windows.Forms.Form
     ''' The six fp유틸 references start as Nothing; each must be given an instance before any of its
     ''' members is called.
     ''' </summary>
-    Dim gva, gvd, m용지열, m메신저열, fpHelper5, fpHelper6 As fp유틸
+    Dim m최근거래열, m메신저목록열, m용지열, m메신저열, fpHelper5, fpHelper6 As fp유틸
     ''' <summary>
     ''' Held as a String, so comparing two values as they stand orders them as text, for example
     ''' "10" sorts before "9"; convert them before any numeric comparison.
