@@ -8,7 +8,7 @@ Partial Public Class GURMAN
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' vbl walks this array and recolours each entry through late binding, so every element must
+    ''' ck옵션_CheckedChanged walks this array and recolours each entry through late binding, so every element must
     ''' expose Checked and ForeColor.
     ''' </summary>
     Dim unr() As Object
@@ -319,13 +319,13 @@ Partial Public Class GURMAN
                 uvy = New ArrayList
         End Select
     End Sub
-    Private Sub vaz(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub GURMAN_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         ' Runs when the form has closed and lowers x모달창카운트 by one, undoing Load's count; no
         ' lower bound is checked here.
         x모달창카운트 = x모달창카운트 - 1
     End Sub
 
-    Private Function vba(ByVal con As OleDbConnection, _
+    Private Function F인쇄구분명(ByVal con As OleDbConnection, _
                               ByVal LNG1 As Integer, ByVal STR1 As String, ByVal STR2 As String) As String
         Dim ls회사코드 As Integer
         Dim lb거래내역표 As Boolean
@@ -351,7 +351,7 @@ Partial Public Class GURMAN
         End If
     End Function
 
-    Private Sub vbb(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
+    Private Sub ck오늘_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
         ' Both guards must pass before any picker is reformatted, so the handler is inert while
         ' input is blocked or uoe is False.
         If 입력금지상태() Then Exit Sub
@@ -382,13 +382,13 @@ Partial Public Class GURMAN
         End If
     End Sub
 
-    Private Sub vbc(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt오늘.Click
+    Private Sub bt오늘_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt오늘.Click
         ' Like ticking ck오늘, this uses the real system date rather than x가상시계.
         dt1.Value = Today
         dt2.Value = Today
     End Sub
 
-    Private Sub vbd(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
+    Private Sub bt금월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금월.Click
         ' Any exception from the conversion or from a date outside the picker range is swallowed,
         ' and the click then has no further effect.
         Try
@@ -398,7 +398,7 @@ Partial Public Class GURMAN
         End Try
     End Sub
 
-    Private Sub vbe(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전월.Click
+    Private Sub bt전월_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전월.Click
         Try
             ' The step back is taken from the current dt1, not from the clock, so repeated clicks
             ' walk back one month at a time.
@@ -410,7 +410,7 @@ Partial Public Class GURMAN
         End Try
     End Sub
 
-    Private Sub vbf(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전주.Click
+    Private Sub bt전주_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전주.Click
         Dim li요일 As Integer = dt1.Value.DayOfWeek
         Try
             ' DayOfWeek counts Sunday as 0, so subtracting it plus 7 lands on the Sunday of the
@@ -422,7 +422,7 @@ Partial Public Class GURMAN
         End Try
     End Sub
 
-    Private Sub vbg(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전일.Click
+    Private Sub bt전일_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전일.Click
         Try
             ' Moves one day back from the current dt1 and collapses the period to that single day.
             dt1.Value = util.CTOD(util.DTOC(dt1.Value.AddDays(-1), False, 0))
@@ -431,7 +431,7 @@ Partial Public Class GURMAN
         End Try
     End Sub
 
-    Private Sub vbh(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금주.Click
+    Private Sub bt금주_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금주.Click
         ' The week is taken from x가상시계. For example, a Thursday (4) gives the Sunday 4 days before
         ' and the Saturday 2 days after.
         Dim li요일 As Integer = x가상시계.DayOfWeek
@@ -442,7 +442,7 @@ Partial Public Class GURMAN
         End Try
     End Sub
 
-    Private Sub vbi(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
+    Private Sub bt금년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금년.Click
         Try
             ' The leading four characters of the DTOC text, followed by -01 and -01, give the
             ' first day of the year; AddYears(0) leaves the clock date unchanged.
@@ -452,7 +452,7 @@ Partial Public Class GURMAN
         End Try
     End Sub
 
-    Private Sub vbj(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전년.Click
+    Private Sub bt전년_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전년.Click
         Try
             ' Steps back one year from the current dt1, so repeated clicks move one year each
             ' time.
@@ -463,7 +463,7 @@ Partial Public Class GURMAN
         End Try
     End Sub
 
-    Private Sub vbk(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt도움말.Click
+    Private Sub bt도움말_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt도움말.Click
         Dim frm As QNAhelp = New QNAhelp
         ' Opens a help window for topic 1332 with Show rather than ShowDialog, so this form stays
         ' usable while the help is open.
@@ -471,7 +471,7 @@ Partial Public Class GURMAN
         frm.Show()
     End Sub
 
-    Private Sub vbl(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+    Private Sub ck옵션_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
     ck현금거래내역표시.CheckedChanged, ck현재잔액표시.CheckedChanged, ck견적내역.CheckedChanged, ck발수주내역.CheckedChanged, _
     ck거래있는곳만.CheckedChanged, ck소계잔액표시.CheckedChanged, ck관리코드.CheckedChanged, ck한건소계표시.CheckedChanged, _
     ck건별소계.CheckedChanged, ck단위인쇄.CheckedChanged, ck3개월거래집계.CheckedChanged, ck부품전표인쇄.CheckedChanged, _
@@ -480,7 +480,7 @@ Partial Public Class GURMAN
     ck소계색상표시.CheckedChanged, ck회계거래처자동회계용.CheckedChanged, ck팩스.CheckedChanged, ck주소.CheckedChanged, _
     ck이메일.CheckedChanged, ck휴대폰.CheckedChanged, ck전화번호.CheckedChanged, ck담당.CheckedChanged, _
     ck내부코드.CheckedChanged, ck품목별집계.CheckedChanged, ck상호타이틀.CheckedChanged
-        ' Shares the guards used by vbb, so changes to Checked made while uoe is False leave the
+        ' Shares the guards used by ck오늘_CheckedChanged, so changes to Checked made while uoe is False leave the
         ' colours as they are.
         If 입력금지상태() Then Exit Sub
         If uoe = False Then Exit Sub

@@ -4,7 +4,7 @@ Partial Public Class GURMAN
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' vax compares these with the first five characters of row fields, so each one works as a
+    ''' F기간요약작성 compares these with the first five characters of row fields, so each one works as a
     ''' period key: uod gives index 0, uoc index 1 and uob index 2.
     ''' </summary>
     Private uob, uoc, uod As String
@@ -55,7 +55,7 @@ Partial Public Class GURMAN
     ''' The list is rebuilt only on OK, from checked dialog rows only: subitem 1 becomes the text
     ''' and subitem 7 the second column. uwj is cleared even on cancel.
     ''' </summary>
-    Private Sub van(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt복수거래처선택.Click
+    Private Sub bt복수거래처선택_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt복수거래처선택.Click
         Dim c As New SEL_CUST : c.ShowDialog() : If c.DialogResult = DialogResult.OK Then
             Dim d, e As Integer : Dim f As Boolean : lv복수거래처.Items.Clear()
             For d = 0 To c.ListView1.Items.Count - 1 : f = False
@@ -70,10 +70,10 @@ Partial Public Class GURMAN
     ''' <summary>
     ''' Enter follows the same path as the lookup button, but first resets uwi to false.
     ''' </summary>
-    Private Sub vao(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
-        If b.KeyCode = Keys.Enter Then b.Handled = True : uwi = False : Call vap(a, b)
+    Private Sub tb거래처_KeyUp(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
+        If b.KeyCode = Keys.Enter Then b.Handled = True : uwi = False : Call bt거래처_Click(a, b)
     End Sub
-    Private Sub vap(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt거래처.Click
+    Private Sub bt거래처_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt거래처.Click
         Me.Cursor = Cursors.WaitCursor : lv복수거래처.Focus()
         ' A positive first element counts as a found customer. Its second element becomes the only
         ' list entry, and the first element is stored as that entry's subitem.
@@ -87,34 +87,34 @@ Partial Public Class GURMAN
     ''' <summary>
     ''' Esc closes the form (KeyPreview lets the form see the key first).
     ''' </summary>
-    Private Sub vaq(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub GURMAN_KeyDown(ByVal a As System.Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case b.KeyCode
             Case Keys.Escape 'Esc버튼 누르면 닫기
                 b.Handled = True : Me.Close()
         End Select
     End Sub
-    Private Sub vas(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb출력양식.SelectedIndexChanged
+    Private Sub cb출력양식_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb출력양식.SelectedIndexChanged
         If uoe Then : uor = cb출력양식.SelectedIndex + 1
-            ' vay only accepts layouts 1, 4 and 6, and passes 37, 38 and 39 to frm양식변경. For all
+            ' bt양식변경_Click only accepts layouts 1, 4 and 6, and passes 37, 38 and 39 to frm양식변경. For all
             ' other layouts the button is disabled.
             If uor = 1 Or uor = 4 Or uor = 6 Then
                 bt양식변경.Enabled = ChkPass("1744934", 70, "") : F라이트제한()
             Else : bt양식변경.Enabled = False : End If
         End If
     End Sub
-    Private Sub vau(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb소계출력.SelectedIndexChanged
+    Private Sub cb소계출력_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb소계출력.SelectedIndexChanged
         uzr = cb소계출력.SelectedIndex + 1
     End Sub
     Private Sub vav(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb집계합산.SelectedIndexChanged
         uzs = cb집계합산.SelectedIndex + 1
     End Sub
-    Private Sub vaw(ByVal a As System.Object, ByVal b As System.EventArgs) Handles tb거래처.GotFocus
+    Private Sub tb거래처_GotFocus(ByVal a As System.Object, ByVal b As System.EventArgs) Handles tb거래처.GotFocus
         Select Case cfgFHAN_ON1
             Case 1 : tb거래처.ImeMode = Windows.Forms.ImeMode.Hangul
             Case 2 : tb거래처.ImeMode = Windows.Forms.ImeMode.Alpha
         End Select
     End Sub
-    Private Sub vax(ByVal a As FarPoint.Win.Spread.SheetView)
+    Private Sub F기간요약작성(ByVal a As FarPoint.Win.Spread.SheetView)
         ' Produces no output when MISUCHECK returns false.
         If MISUCHECK("1744942", MONTHCH2(uot, "1744956"), Nothing) = False Then Exit Sub
         Dim b As OleDbConnection, c As OleDbDataAdapter, d() As String, e As DataTable, g(), h(), l() As Decimal
@@ -191,7 +191,7 @@ Partial Public Class GURMAN
         a.Cells(k - 1, 0).Text = "1745670" : BOX(a, k - 10, 0, k, 2, True) : k += 1
         a.Cells(k, 0).ColumnSpan = a.ColumnCount : a.Cells(k, 0).Text = svCOMPB1
     End Sub
-    Private Sub vay(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt양식변경.Click
+    Private Sub bt양식변경_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt양식변경.Click
         Select Case uor
             Case 1 : Dim c As New frm양식변경(37) : c.ShowDialog() : c.Dispose()
             Case 4 : Dim d As New frm양식변경(38) : d.ShowDialog() : d.Dispose()

@@ -16,7 +16,7 @@ Partial Public Class GURMAN
     ''' and uwd run to the end. urg is a separate balance that also takes in rows after the period
     ''' end.
     ''' </summary>
-    Private Sub vah(ByVal sp As FarPoint.Win.Spread.SheetView)
+    Private Sub F원장작성(ByVal sp As FarPoint.Win.Spread.SheetView)
         Dim j As Integer
         ' dCHA1 and dCHA2 hold the two amounts (uqd and uqe) of the line being written; for
         ' grouped rows they are sums over the group, and their total is what most posting branches

@@ -150,11 +150,11 @@ Partial Public Class GURMAN
             Me.lv복수거래처.Items(0).Checked = True
             bt인쇄.Focus()
         End If
-        ' uoe is set only after every control has its value. Then vbl and vbb run once with the
+        ' uoe is set only after every control has its value. Then ck옵션_CheckedChanged and ck오늘_CheckedChanged run once with the
         ' load event's own arguments.
         uoe = True
-        Call Me.vbl(a, b)
-        Call Me.vbb(a, b)
+        Call Me.ck옵션_CheckedChanged(a, b)
+        Call Me.ck오늘_CheckedChanged(a, b)
     End Sub
     ''' <summary>
     ''' Guarded on MAINWORK, so a call has no effect unless it is "지점"; otherwise it disables only

@@ -116,7 +116,7 @@ Partial Public Class GURMAN
                     ' with False after the UI is restored.
                     Me.Cursor = Cursors.Arrow
                     cn.Close()
-                    vad(False)
+                    F실행상태설정(False)
                     MsgBox(ex.Message)
                     Return False
                 End Try
@@ -145,7 +145,7 @@ Partial Public Class GURMAN
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 cn.Close()
-                vad(False)
+                F실행상태설정(False)
                 MsgBox(ex.Message)
                 Return False
             End Try

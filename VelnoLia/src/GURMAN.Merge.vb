@@ -4,7 +4,7 @@ Partial Public Class GURMAN
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The mode in uzs picks how vak merges rows: 2 matches on one key column, 3 to 7 also match on
+    ''' The mode in uzs picks how F중복행합치기 merges rows: 2 matches on one key column, 3 to 7 also match on
     ''' more columns, and any other value skips merging and only copies rows.
     ''' </summary>
 
@@ -12,7 +12,7 @@ Partial Public Class GURMAN
     ''' Collapses duplicate rows of b in place, adds up their numeric fields into the surviving row,
     ''' then appends every remaining row of b to a and empties b.
     ''' </summary>
-    Private Sub vak(ByVal a As FarPoint.Win.Spread.SheetView, ByVal b As FarPoint.Win.Spread.SheetView)
+    Private Sub F중복행합치기(ByVal a As FarPoint.Win.Spread.SheetView, ByVal b As FarPoint.Win.Spread.SheetView)
 
         Dim i, j, k, k1, k4, k111, r As Integer
         Dim t1, t2, t11, t22 As String

@@ -124,7 +124,7 @@ Partial Public Class GURMAN
                 da.Fill(xa거래일(nLastIdxDT))
             Catch ex As Exception
                 Cursor = Cursors.Arrow
-                Call vad(False)
+                Call F실행상태설정(False)
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
@@ -166,7 +166,7 @@ Partial Public Class GURMAN
         ' If no partner was kept, the user is told there is no data and nothing is printed.
         If 순서배열.Length = 0 Then
             Cursor = Cursors.Arrow
-            Call vad(False)
+            Call F실행상태설정(False)
             MsgBox("거래자료가 없습니다." & vbCrLf)
             Exit Sub
         End If
@@ -476,7 +476,7 @@ Partial Public Class GURMAN
             ' A False from PRT for any partner stops the loop, leaving any sheets already built in
             ' place.
             If PRT(N, 순서배열(N)) = False Then
-                Call vad(False)
+                Call F실행상태설정(False)
                 Exit Sub
             End If
 

@@ -11,7 +11,7 @@ Partial Public Class GURMAN
     ''' </summary>
     Private uof As System.Threading.Thread
     ''' <summary>
-    ''' Progress count that vac copies into PBar1, reset to 0 by every vad call.
+    ''' Progress count that F진행표시 copies into PBar1, reset to 0 by every F실행상태설정 call.
     ''' </summary>
     Private uog As Integer
     Private uoh As Boolean
@@ -29,12 +29,12 @@ Partial Public Class GURMAN
             Me.Close()
         Else
             uof.Abort()
-            vad(False)
+            F실행상태설정(False)
         End If
     End Sub
 
     Private Sub T1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        vac()
+        F진행표시()
         ' For example, a start at second 100 and a tick at second 165 shows 65 seconds.
         Dim tSec As Integer = util.ToSECOND(Now) - uoi
         If tSec > 0 Then
@@ -43,7 +43,7 @@ Partial Public Class GURMAN
         If uoh = True Then
             ' The timer is stopped and uoh is cleared before ShowDialog blocks, so a later tick
             ' cannot show the window twice.
-            vad(False)
+            F실행상태설정(False)
             uoh = False
             If is모달폼 = True Then
                 uzp.MinimizeBox = False
@@ -56,7 +56,7 @@ Partial Public Class GURMAN
         End If
     End Sub
 
-    Private Sub vac()
+    Private Sub F진행표시()
         ' This skips a zero maximum, which would divide by zero, and a value above the maximum,
         ' which ProgressBar rejects; 37 of 120 shows 30.8%.
         If PBar1.Maximum <= 0 Or uog > PBar1.Maximum Then Exit Sub
@@ -64,7 +64,7 @@ Partial Public Class GURMAN
         lbPer.Text = util.ROUND(CDec(PBar1.Value / PBar1.Maximum * 100), 1) & "%"
     End Sub
 
-    Private Sub vad(isRunning As Boolean)
+    Private Sub F실행상태설정(isRunning As Boolean)
         Timer1.Enabled = isRunning
         bt인쇄.Enabled = Not isRunning
         bt복수거래처선택.Enabled = Not isRunning
@@ -86,7 +86,7 @@ Partial Public Class GURMAN
         End If
         F라이트제한()
         uog = 0
-        vac()
+        F진행표시()
     End Sub
 
     Private Sub bt인쇄_Click(sender As Object, e As EventArgs) Handles bt인쇄.Click
@@ -126,13 +126,13 @@ Partial Public Class GURMAN
         End If
 
         Cursor = Cursors.WaitCursor
-        vad(True)
+        F실행상태설정(True)
 
         uzp = New frmPRINT
 
         ' The print window is registered in config.al독립폼 before the worker starts.
         config.al독립폼.Add(New Object() {uzp, ""})
-        uof = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf vaf))
+        uof = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf F인쇄작업))
         uof.Start()
     End Sub
 #End Region

@@ -1,7 +1,7 @@
 Partial Public Class GURMAN
 
     ''' <summary>
-    ''' True while a print job runs (vad has switched the form to running), so the option handlers
+    ''' True while a print job runs (F실행상태설정 has switched the form to running), so the option handlers
     ''' leave the inputs alone.
     ''' </summary>
     Private Function 입력금지상태() As Boolean

@@ -30,7 +30,7 @@ Partial Public Class GURMAN
     Dim uzg As Decimal, uzh As Decimal, uzi As Decimal, uzj As Decimal
 
     ''' <summary>
-    ''' uzn holds the rows walked by vai, and uzp supplies the column index for each named sheet
+    ''' uzn holds the rows walked by F합계작성, and uzp supplies the column index for each named sheet
     ''' column.
     ''' </summary>
     Dim uzp As frmPRINT
@@ -39,7 +39,7 @@ Partial Public Class GURMAN
     ''' The field totals are not reset here, so a second call starts from the values the first call
     ''' left.
     ''' </summary>
-    Private Sub vai(a As SheetView)
+    Private Sub F합계작성(a As SheetView)
         Dim i As Integer, MyX As String, dr As Integer
         With a
             .RowCount = 0
