@@ -73,7 +73,7 @@ Partial Public Class DeskTeltaDex
         Dim oWriter As System.IO.StreamWriter
         Dim sTemp As String = "C:\Windows\system32\KFTC_FB_RCVOUT.TXT"
 
-        ' eru is the request file that etg writes and passes to the helper. erv is the
+        ' eru is the request file that bt계좌거래내역_Click writes and passes to the helper. erv is the
         ' result file that tm결과찾기_Tick polls for, and both sit in erm\temp.
         eru = erm & "temp\KFTC_FB_RCV.TXT"
         erv = erm & "temp\KFTC_FB_RCVOUT.TXT"
@@ -231,7 +231,7 @@ Partial Public Class DeskTeltaDex
         End If
 
         ' Empties both grids and the status labels, so no rows from an earlier session show before
-        ' etg fills them.
+        ' bt계좌거래내역_Click fills them.
         fpS.RowCount = 0
         fp가수금S.RowCount = 0
         lb조회일시.Text = ""
@@ -250,7 +250,7 @@ Partial Public Class DeskTeltaDex
         ern = True
 
         Call ENB단위기능(False)
-        Call etg(eventSender, eventArgs)
+        Call bt계좌거래내역_Click(eventSender, eventArgs)
     End Sub
 
     ''' <summary>
@@ -362,7 +362,7 @@ Partial Public Class DeskTeltaDex
         pb시디.Visible = Value
     End Sub
 
-    Private Sub etg(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt계좌거래내역.Click
+    Private Sub bt계좌거래내역_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt계좌거래내역.Click
         erz = Now
 
         ENB단위기능(True)

@@ -165,7 +165,7 @@ Partial Public Class DeskTeltaDex
     ''' <summary>
     ''' Even with an empty grid this still closes with Yes, leaving the public fields unchanged.
     ''' </summary>
-    Private Sub evw(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt확인.Click
+    Private Sub bt확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt확인.Click
         Dim cnt As Integer
         If e6EgGHlmH(&H8F0) = False Then Exit Sub
 

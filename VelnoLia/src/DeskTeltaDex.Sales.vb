@@ -277,7 +277,7 @@ Partial Public Class DeskTeltaDex
 
     Private Shadows Sub evd(ByVal sender As Object, ByVal e As System.EventArgs)
         erz = Now
-        evt(sender, e)
+        btDB검색_Click(sender, e)
     End Sub
 
 

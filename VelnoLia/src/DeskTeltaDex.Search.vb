@@ -33,7 +33,7 @@ Partial Public Class DeskTeltaDex
     ''' If either conversion throws, the error is swallowed and the pickers keep whatever was
     ''' already assigned.
     ''' </summary>
-    Private Sub etl(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전주.Click
+    Private Sub bt전주_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전주.Click
 
 
         Dim a요일 As Integer = dt1.Value.DayOfWeek
@@ -51,7 +51,7 @@ Partial Public Class DeskTeltaDex
     ''' <summary>
     ''' Steps dt1 back one day and sets dt2 to the same day, so the range covers a single day.
     ''' </summary>
-    Private Sub etm(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전일.Click
+    Private Sub bt전일_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전일.Click
 
 
         Try
@@ -66,7 +66,7 @@ Partial Public Class DeskTeltaDex
     ''' Sets the range to the current Sunday-to-Saturday week of x가상시계, not of dt1. For a Thursday
     ''' (4), dt1 is four days back and dt2 is 6 - 4 = 2 days ahead.
     ''' </summary>
-    Private Sub etn(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금주.Click
+    Private Sub bt금주_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt금주.Click
 
         Dim a요일 As Integer = x가상시계.DayOfWeek
 
@@ -119,7 +119,7 @@ Partial Public Class DeskTeltaDex
     ''' row is centred, the message turns blue and esk is cleared. If no row matches, esk is set so
     ''' the next search starts from the top.
     ''' </summary>
-    Private Sub etq(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt리스트검색.Click
+    Private Sub bt리스트검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt리스트검색.Click
 
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(2184) Then
 
@@ -228,17 +228,17 @@ Partial Public Class DeskTeltaDex
 
     End Sub
     ''' <summary>
-    ''' Polls OCommMsgBank for automatic search requests. A refresh request reloads through etg and
+    ''' Polls OCommMsgBank for automatic search requests. A refresh request reloads through bt계좌거래내역_Click and
     ''' takes priority. With no pending name, the timer stays on and nothing else happens. Otherwise
     ''' the timer is switched off while the request is handled.
     ''' </summary>
-    Private Sub etr(ByVal sender As Object, ByVal e As System.EventArgs) Handles tm자동검색.Tick
+    Private Sub tm자동검색_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tm자동검색.Tick
 
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(2188) Then
 
             If OCommMsgBank.is계좌조회갱신요청() Then
                 esl = Now()
-                etg(sender, e)
+                bt계좌거래내역_Click(sender, e)
                 Exit Sub
             End If
 
@@ -249,7 +249,7 @@ Partial Public Class DeskTeltaDex
 
             tm자동검색.Enabled = False
 
-            ' If no query time is shown yet, the grid is loaded first through etg and the pending
+            ' If no query time is shown yet, the grid is loaded first through bt계좌거래내역_Click and the pending
             ' name is left for a later tick. A requested start date is applied only when it comes
             ' before today's DTOC4 text. The two values are compared as strings, so both must use
             ' the same sortable format.
@@ -259,7 +259,7 @@ Partial Public Class DeskTeltaDex
                     OCommMsgBank.계좌시작일자요청 = ""
                 End If
                 esl = Now()
-                etg(sender, e)
+                bt계좌거래내역_Click(sender, e)
                 Exit Sub
             End If
 
@@ -273,10 +273,10 @@ Partial Public Class DeskTeltaDex
                 OCommMsgBank.set계좌검색열초기화()
                 lb거래처코드.Text = ""
                 tm자동검색.Enabled = True
-                ' Forces etq to scan from row 0, since the new name is unrelated to the current
+                ' Forces bt리스트검색_Click to scan from row 0, since the new name is unrelated to the current
                 ' position.
                 esk = True
-                etq(sender, e)
+                bt리스트검색_Click(sender, e)
             End If
 
         End If
@@ -284,7 +284,7 @@ Partial Public Class DeskTeltaDex
     End Sub
     ''' <summary>
     ''' Fills ero and erp in pairs so that index i in one list matches index i in the other. Only
-    ''' erp is shown in cb은행코드. ett looks up ero with the combo's SelectedIndex. The lists are only
+    ''' erp is shown in cb은행코드. bt예금주_Click looks up ero with the combo's SelectedIndex. The lists are only
     ''' ever appended to, so a second call would add every pair again and the combo would list them
     ''' twice.
     ''' </summary>
@@ -381,7 +381,7 @@ Partial Public Class DeskTeltaDex
     ''' Starts the account-holder check as a separate hidden process and returns without waiting for
     ''' it. tm결과찾기 is switched on afterwards. Runs only when e6EgGHlmH(2196) returns True.
     ''' </summary>
-    Private Sub ett(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt예금주.Click
+    Private Sub bt예금주_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt예금주.Click
 
 
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(2196) = False Then

@@ -8,7 +8,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     ''' <summary>
-    ''' Idle time since erz, computed once per tick in evk and used for both the 600-second check
+    ''' Idle time since erz, computed once per tick in tm1000ms컨트롤_Tick and used for both the 600-second check
     ''' and the countdown label.
     ''' </summary>
     Dim esb As TimeSpan
@@ -17,7 +17,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evk(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tm1000ms컨트롤.Tick
+    Private Sub tm1000ms컨트롤_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tm1000ms컨트롤.Tick
         ' The focus request is handled before anything else and cleared at once, so later Exit Sub
         ' paths cannot leave it pending for another tick.
         Select Case esw
@@ -52,21 +52,21 @@ Partial Public Class DeskTeltaDex
                 config.OCommMsgBank.계좌시작일자요청 = ""
             Else
                 ' A request later than today is clamped to Now, and otherwise dt1 moves back to
-                ' the requested date. The request is cleared before etg runs, and Exit Sub skips
+                ' the requested date. The request is cleared before bt계좌거래내역_Click runs, and Exit Sub skips
                 ' the idle check and the label update for this tick.
                 If config.OCommMsgBank.계좌시작일자요청 > util.DTOC4(Now, False) Then dt1.Value = Now Else dt1.Value = util.CTOD(config.OCommMsgBank.계좌시작일자요청)
                 config.OCommMsgBank.계좌시작일자요청 = ""
-                Call etg(sender, e)
+                Call bt계좌거래내역_Click(sender, e)
                 Exit Sub
             End If
         End If
 
         esb = Now.Subtract(erz)
         ' After more than 600 idle seconds, erz is reset first, so the refresh fires once per idle
-        ' period. While pb시디 is visible, etg is skipped but the clock still restarts.
+        ' period. While pb시디 is visible, bt계좌거래내역_Click is skipped but the clock still restarts.
         If esb.TotalSeconds > 600 Then
             erz = Now
-            If pb시디.Visible = False Then etg(sender, e)
+            If pb시디.Visible = False Then bt계좌거래내역_Click(sender, e)
         End If
 
         ' Remaining seconds until the idle refresh; for example, 450 seconds idle passes CLng(150)
@@ -78,11 +78,11 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evl(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색붙여넣기.Click
-        ' Runs evt directly, just as the search button would. Assigning Text also raises
-        ' TextChanged when the text differs, so evm counts this as activity.
+    Private Sub bt검색붙여넣기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색붙여넣기.Click
+        ' Runs btDB검색_Click directly, just as the search button would. Assigning Text also raises
+        ' TextChanged when the text differs, so tb검색_TextChanged counts this as activity.
         tb검색.Text = Clipboard.GetText()
-        evt(sender, e)
+        btDB검색_Click(sender, e)
 
 
     End Sub
@@ -91,10 +91,10 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb검색.TextChanged
+    Private Sub tb검색_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb검색.TextChanged
 
 
-        ' Typing in the search box postpones the 600-second idle refresh in evk.
+        ' Typing in the search box postpones the 600-second idle refresh in tm1000ms컨트롤_Tick.
         erz = Now '탐색하는 동안 공백기록
 
 
@@ -104,7 +104,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fp.MouseHover, gb출력기간.MouseHover, gb매출전표작성.MouseHover
+    Private Sub fp_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fp.MouseHover, gb출력기간.MouseHover, gb매출전표작성.MouseHover
 
 
     End Sub
@@ -113,11 +113,11 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evo(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fp.MouseMove, gb출력기간.MouseMove, gb매출전표작성.MouseMove
+    Private Sub fp_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fp.MouseMove, gb출력기간.MouseMove, gb매출전표작성.MouseMove
 
 
         ' Only mouse movement over the grid or the two group boxes counts as activity; hovering,
-        ' handled by evn, does nothing.
+        ' handled by fp_MouseHover, does nothing.
         erz = Now '마우스 움직일때를 최근동작시점으로
 
 
@@ -352,7 +352,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evr(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles fp.ColumnWidthChanged
+    Private Sub fp_ColumnWidthChanged(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles fp.ColumnWidthChanged
         ' Only the first column in the change list is mirrored, and it uses the same index in
         ' fp가수금S, which assumes both sheets share one column layout.
         Dim temp컬럼번호 As Integer = CInt(e.ColumnList(0).FirstColumn)
@@ -364,7 +364,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evs(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fp가수금.CellDoubleClick
+    Private Sub fp가수금_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fp가수금.CellDoubleClick
 
         Dim temp순번 As Integer
         Dim 행번호 As Integer
@@ -392,7 +392,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDB검색.Click
+    Private Sub btDB검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDB검색.Click
 
 
         Dim StrWHERE As String = ""
@@ -425,7 +425,7 @@ Partial Public Class DeskTeltaDex
             End If
         End If
 
-        ' Index 1 adds [출금액] = 0 and index 2 adds [입금액] = 0; index 0 adds no condition. evu uses
+        ' Index 1 adds [출금액] = 0 and index 2 adds [입금액] = 0; index 0 adds no condition. bt저장된계좌조회_Click uses
         ' the same meaning of these indexes.
         If StrSQL = "" Then StrSQL = "(1 = 1)"
         Select Case cb입출금.SelectedIndex
@@ -448,7 +448,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
+    Private Sub bt저장된계좌조회_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장된계좌조회.Click
 
 
         Dim StrFULL쿼리 As String = ""
@@ -486,7 +486,7 @@ Partial Public Class DeskTeltaDex
         StrFULL쿼리 = "select *" & StrWHEREs & " " & StrFROM & "where " & StrWHERE & " and (" & StrSQL & ")"
 
 
-        ' Unlike evt, no search text is passed to evv here.
+        ' Unlike btDB검색_Click, no search text is passed to evv here.
         Call evv(StrFULL쿼리, "")
     End Sub
 End Class
