@@ -18,13 +18,13 @@ Partial Public Class ILMAIN
     ''' <summary>
     ''' Timer2_Tick redraws this calendar for dt날짜's date when wlp has been set.
     ''' </summary>
-    Private wmx As C달력
+    Private m달력그리드 As C달력
     ''' <summary>
-    ''' wna and wnb are always handed to m삭제취소종료처리 together and then replaced together; wna's count
+    ''' m삭제L1자료 and m삭제L2자료 are always handed to m삭제취소종료처리 together and then replaced together; m삭제L1자료's count
     ''' decides whether the undo-delete menu is offered.
     ''' </summary>
-    Private wna As New System.Collections.ArrayList
-    Private wnb As New System.Collections.ArrayList
+    Private m삭제L1자료 As New System.Collections.ArrayList
+    Private m삭제L2자료 As New System.Collections.ArrayList
 #Region " Windows Form Designer generated code "
 
 	Friend WithEvents tb거래처 As System.Windows.Forms.TextBox
@@ -40,9 +40,9 @@ Partial Public Class ILMAIN
     Private Sub ctm라인정보_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ctm라인정보.Click
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(10128) Then
             Dim 둘째값, 첫째값 As Integer
-            ' The active row index goes through woe, and that result goes through L1, before any
+            ' The active row index goes through F줄번호, and that result goes through L1, before any
             ' cell is read; every field in the message comes from that one resulting row.
-            Dim 실제행 As Integer = woe(fpS.ActiveRowIndex)
+            Dim 실제행 As Integer = F줄번호(fpS.ActiveRowIndex)
             첫째값 = CInt(fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871420), True, True)).Value)
             둘째값 = CInt(fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871432), True, True)).Value)
             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871444) & fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871458), True, True)).Value & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871468) & _
@@ -75,7 +75,7 @@ Partial Public Class ILMAIN
         ActiveRow = fpS.ActiveRowIndex
 
         바닥줄 = util.BooIF(util.drMOD(ActiveRow, 2) = 0, True, False)
-        실제행 = woe(ActiveRow)
+        실제행 = F줄번호(ActiveRow)
 
         ' The record's 구분 value also drives isACC in the odd-row branch.
         col구분 = fpS.Cells(L1(실제행), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871674), True, True)).Value
@@ -91,9 +91,9 @@ Partial Public Class ILMAIN
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871696), True, True)
                     If ASCAN(New Integer() {7, 8, 9, 10}, col구분) = -1 Then m계산서폭이()
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871704), True, True)
-                    wpq()
+                    F품목선택()
                 Case f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871712), True, True)
-                    wps()
+                    F거래처선택()
             End Select
         Else
             ' In both odd-row columns, isACC(col구분) picks the invoice action (print or zero rate)
@@ -103,13 +103,13 @@ Partial Public Class ILMAIN
                     If isACC(col구분) Then
                         m계산서출력()
                     Else
-                        wpv()
+                        F적요입력()
                     End If
                 Case f2.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1871728), True, True)
                     If isACC(col구분) Then
                         m영세율()
                     Else
-                        wpv()
+                        F적요입력()
                     End If
             End Select
         End If
@@ -170,7 +170,7 @@ Partial Public Class ILMAIN
         End If
         If wlp Then
             wlp = False
-            wmx.F달력표시(dt날짜.Value, True, False)
+            m달력그리드.F달력표시(dt날짜.Value, True, False)
         End If
     End Sub
 
@@ -186,15 +186,15 @@ Partial Public Class ILMAIN
     ''' zero and disables the item.
     ''' </summary>
     Private Sub ctm삭제취소_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ctm삭제취소.Click
-        m삭제취소종료처리(wna, wnb, "삭제취소", True)
-        wna = New ArrayList
-        wnb = New ArrayList
+        m삭제취소종료처리(m삭제L1자료, m삭제L2자료, "삭제취소", True)
+        m삭제L1자료 = New ArrayList
+        m삭제L2자료 = New ArrayList
     End Sub
 
     Private Sub ct기타_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ct기타.Popup
         ' With three pending entries the item reads "삭제취소(3건)"; with none it is disabled.
-        ctm삭제취소.Enabled = wna.Count > 0
-        ctm삭제취소.Text = "삭제취소(" & wna.Count & "건)"
+        ctm삭제취소.Enabled = m삭제L1자료.Count > 0
+        ctm삭제취소.Text = "삭제취소(" & m삭제L1자료.Count & "건)"
     End Sub
 End Class
 ''' <summary>

@@ -12,7 +12,7 @@ Partial Public Class ILMAIN
 
 #Region "MENU-적요수정"
     ''' <summary>
-    ''' Each rejection below calls woh(True, True) and restores the arrow cursor before returning,
+    ''' Each rejection below calls F다음줄이동(True, True) and restores the arrow cursor before returning,
     ''' so no cell of the row has been changed at that point.
     ''' </summary>
     Private Sub wpt()
@@ -20,9 +20,9 @@ Partial Public Class ILMAIN
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-        ' woe turns the grid's active row index into the record index r, and L1(r) and L2(r) then
+        ' F줄번호 turns the grid's active row index into the record index r, and L1(r) and L2(r) then
         ' give that record's two sheet rows.
-        Dim r As Integer = woe(fpS.ActiveRow.Index)
+        Dim r As Integer = F줄번호(fpS.ActiveRow.Index)
 
         Dim TO_CODE, FR_SEQ, vTYP As Integer
         Dim FR_PRC As Decimal
@@ -36,20 +36,20 @@ Partial Public Class ILMAIN
         EditTyp = fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text
 
         ' When 적요 holds "직접수정", it is cleared and 일련번호 is reset to 0; the method then returns
-        ' after wpp without opening G_EDIT and without calling wok.
+        ' after F행계산 without opening G_EDIT and without calling F다음칸이동.
         If EditTyp = "직접수정" Then
             wly = True
 
             fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text = ""
             fpS.Cells(L1(r), f.pos(Col1.일련번호, True, True)).Text = CStr(0)
 
-            wpp(r, True)
+            F행계산(r, True)
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
 
-        ' wnn(True) runs before the dialog opens; ctm기타취소 calls wnn(False).
-        Call wnn(True)
+        ' F현재줄표시(True) runs before the dialog opens; ctm기타취소 calls F현재줄표시(False).
+        Call F현재줄표시(True)
         bt종료.Focus()
 
         Dim Rt() As String
@@ -65,7 +65,7 @@ Partial Public Class ILMAIN
         TO_CODE = Rt(0)
 
         If TO_CODE < 1 Then
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
@@ -75,7 +75,7 @@ Partial Public Class ILMAIN
         If vTYP = 20 Or vTYP = 26 Then
             If ASCAN(OUTARR, TO_CODE) < 1 Then
                 MSGSTOP("외상매출현금성거래 불가", "잘못입력")
-                woh(True, True)
+                F다음줄이동(True, True)
                 Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 Exit Sub
             End If
@@ -97,7 +97,7 @@ Partial Public Class ILMAIN
         ' vTYP 11 or 12 is rejected when both sides read UOMJMS 10.
         If (vTYP = 11 Or vTYP = 12) And (fjms = 10 And tjms = 10) Then
             MSGSTOP("현금과 예금사이의 거래입니다." + DBUtil.GuraeRead("UOMJMS", TO_CODE, False, False) + (vbLf & "수입/지출항목을 선택...") + GURSTR(tjms), "오입력")
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
@@ -134,9 +134,9 @@ Partial Public Class ILMAIN
         fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text = Rt(0)
         fpS.Cells(L1(r), f.pos(Col1.구좌수정, True, True)).Text = "수정"
 
-        wlk = True
-        wpp(r, True)
-        wpr(r)
+        m변경됨 = True
+        F행계산(r, True)
+        F행잠금(r)
 
 
         ' Only for 특수업종 53 with 금액 at 0. CUSTJAN_DATE gets mDate and mJunNo - 1 and returns the
@@ -158,8 +158,8 @@ Partial Public Class ILMAIN
 
         End If
 
-        ' wok runs last on every path that reaches the end.
-        wok()
+        ' F다음칸이동 runs last on every path that reaches the end.
+        F다음칸이동()
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 #End Region
@@ -174,20 +174,20 @@ Partial Public Class ILMAIN
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-        Dim r As Integer = woe(fpS.ActiveRow.Index)
+        Dim r As Integer = F줄번호(fpS.ActiveRow.Index)
         Dim TrnTo As Integer = fpS.Cells(L1(r), f.pos(Col1.현금, True, True)).Value
 
         EditTyp = fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text
 
 
-        ' Unlike wpt, this "직접수정" path also calls wok before returning.
+        ' Unlike wpt, this "직접수정" path also calls F다음칸이동 before returning.
         If EditTyp = "직접수정" Then
 
             fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text = ""
             fpS.Cells(L1(r), f.pos(Col1.일련번호, True, True)).Text = CStr(0)
 
-            wpp(r, True)
-            wok()
+            F행계산(r, True)
+            F다음칸이동()
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
@@ -195,11 +195,11 @@ Partial Public Class ILMAIN
 
         Dim Rt() As String
 
-        ' A returned code below 1 cancels through woh(True, True), and the row is left untouched.
+        ' A returned code below 1 cancels through F다음줄이동(True, True), and the row is left untouched.
         Rt = MAINUT3.S_EDIT(TrnTo, EditTyp, False, False)
         TrnTo = Rt(0)
         If TrnTo < 1 Then
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
@@ -208,10 +208,10 @@ Partial Public Class ILMAIN
         fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text = Rt(0)
         fpS.Cells(L1(r), f.pos(Col1.구좌수정, True, True)).Text = "수정"
 
-        wlk = True
+        m변경됨 = True
 
-        wpp(r, True)
-        wok()
+        F행계산(r, True)
+        F다음칸이동()
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 #End Region
@@ -221,10 +221,10 @@ Partial Public Class ILMAIN
     ''' Does nothing when 적요 is locked; otherwise frmBIGO opens modally, and only an OK result
     ''' writes to the row.
     ''' </summary>
-    Private Sub wpv()
+    Private Sub F적요입력()
         Dim dlg As frmBIGO
 
-        Dim r As Integer = woe(fpS.ActiveRow.Index)
+        Dim r As Integer = F줄번호(fpS.ActiveRow.Index)
 
         If fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Locked = True Then
             Exit Sub
@@ -237,7 +237,7 @@ Partial Public Class ILMAIN
 
         ' Once this block finishes, 적요 holds dlg.cReturn and 구좌수정 holds "수정".
         If dlg.DialogResult = Windows.Forms.DialogResult.OK Then
-            wlk = True
+            m변경됨 = True
             fpS.Cells(L1(r), f.pos(Col1.적요, True, True)).Text = dlg.cReturn
             fpS.Cells(L1(r), f.pos(Col1.구좌수정, True, True)).Text = dlg.cReturn
             fpS.Cells(L1(r), f.pos(Col1.구좌수정, True, True)).Text = "수정"
@@ -246,8 +246,8 @@ Partial Public Class ILMAIN
         ' cReturn is read before Dispose, which happens whether or not OK was pressed.
         dlg.Dispose()
 
-        ' wok runs even when the dialog was cancelled.
-        wok()
+        ' F다음칸이동 runs even when the dialog was cancelled.
+        F다음칸이동()
     End Sub
 #End Region
 
@@ -261,7 +261,7 @@ Partial Public Class ILMAIN
 
         Dim DynArr() As String
 
-        Dim r As Integer = woe(fpS.ActiveRow.Index)
+        Dim r As Integer = F줄번호(fpS.ActiveRow.Index)
 
         Dim vTYP As Integer
 
@@ -284,11 +284,11 @@ Partial Public Class ILMAIN
 
         wma = True
 
-        ' "직접수정" in 수입금액 clears 수입가격, sets 예금 to 0 and returns after wpp, without calling wok.
+        ' "직접수정" in 수입금액 clears 수입가격, sets 예금 to 0 and returns after F행계산, without calling F다음칸이동.
         If FACODE = "직접수정" Then
             fpS.Cells(L2(r), f2.pos(Col2.수입가격, True, True)).Text = ""
             fpS.Cells(L1(r), f.pos(Col1.예금, True, True)).Text = CStr(0)
-            wpp(r, True)
+            F행계산(r, True)
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
@@ -343,10 +343,10 @@ Partial Public Class ILMAIN
         End If
         fpS.Cells(L1(r), f.pos(Col1.구좌수정, True, True)).Text = "수정"
 
-        wlk = True
-        wpp(r, True)
+        m변경됨 = True
+        F행계산(r, True)
 
-        wok()
+        F다음칸이동()
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 #End Region
@@ -362,7 +362,7 @@ Partial Public Class ILMAIN
         Dim DynArr() As String
 
 
-        Dim r As Integer = woe(fpS.ActiveRow.Index)
+        Dim r As Integer = F줄번호(fpS.ActiveRow.Index)
         Dim FACODE_STR, TACODE_STR As String
         Dim vTYP As Integer
         Dim SEQNO, SAUP, tjms As Integer
@@ -382,11 +382,11 @@ Partial Public Class ILMAIN
         TACODE_STR = fpS.Cells(L2(r), f2.pos(Col2.지출금액, True, True)).Text
 
         wma = True
-        ' "직접수정" in 지출금액 clears 지출가격, sets 구좌2 to 0 and returns after wpp, without calling wok.
+        ' "직접수정" in 지출금액 clears 지출가격, sets 구좌2 to 0 and returns after F행계산, without calling F다음칸이동.
         If TACODE_STR = "직접수정" Then
             fpS.Cells(L2(r), f2.pos(Col2.지출가격, True, True)).Text = ""
             fpS.Cells(L1(r), f.pos(Col1.구좌2, True, True)).Value = 0
-            wpp(r, True)
+            F행계산(r, True)
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
@@ -423,25 +423,25 @@ Partial Public Class ILMAIN
         fpS.Cells(L1(r), f.pos(Col1.예금, True, True)).Value = tjms
         fpS.Cells(L1(r), f.pos(Col1.금액, True, True)).Value = fjms
         fpS.Cells(L1(r), f.pos(Col1.구좌수정, True, True)).Text = "수정"
-        wlk = True
-        wpp(r, True)
+        m변경됨 = True
+        F행계산(r, True)
 
-        wok()
+        F다음칸이동()
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 #End Region
 
     Private Sub ctm기타취소_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm기타취소.Click
-        ' Calls wnn with False, the counterpart of the wnn(True) call that wpt makes before
+        ' Calls F현재줄표시 with False, the counterpart of the F현재줄표시(True) call that wpt makes before
         ' G_EDIT.
-        Call wnn(False)
+        Call F현재줄표시(False)
     End Sub
 
 #Region "MENU-저장"
     Private Sub bt저장_Click(sender As System.Object, e As System.EventArgs) Handles bt저장.Click
-        ' The period check runs only after an edit: with wlk False, saving goes straight on; with
-        ' wlk True and wnp False, the save stops before wpl runs or a connection opens.
-        If wlk AndAlso wnp(CTOD(mDate)) = False Then
+        ' The period check runs only after an edit: with m변경됨 False, saving goes straight on; with
+        ' m변경됨 True and F일자확인 False, the save stops before wpl runs or a connection opens.
+        If m변경됨 AndAlso F일자확인(CTOD(mDate)) = False Then
             SIGN("이전결산후 입력하였거나 수정한 자료는" + vbCrLf + "이전결산을 취소한후 저장바랍니다", 2, "저장취소", True, False, True)
             Exit Sub
 
@@ -458,15 +458,15 @@ Partial Public Class ILMAIN
 
         conn.Open()
 
-        ' wpo and then wnj run only when woc succeeds, and both use this one open connection; the
-        ' connection is closed and woj(False) is called whatever woc returns.
-        If woc(conn) Then
-            wpo(conn, "")
-            wnj(conn, True)
+        ' F전표읽기 and then F전표입력사용 run only when F저장 succeeds, and both use this one open connection; the
+        ' connection is closed and F입력줄이동(False) is called whatever F저장 returns.
+        If F저장(conn) Then
+            F전표읽기(conn, "")
+            F전표입력사용(conn, True)
         End If
 
         conn.Close()
-        Call woj(False)
+        Call F입력줄이동(False)
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 #End Region

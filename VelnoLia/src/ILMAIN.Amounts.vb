@@ -13,21 +13,21 @@ Imports VelnoLia.ItemUT
 Partial Public Class ILMAIN
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' wqh reads wmc(j)(k) and wmd(j)(k) for every k below fpS.ColumnCount. Each entry must
+    ''' ctm화일쓰기_Click reads wmc(j)(k) and wmd(j)(k) for every k below fpS.ColumnCount. Each entry must
     ''' therefore be indexable that far, and wmd must have at least as many entries as wmc.
     ''' </summary>
     Private wmc As New ArrayList, wmd As New ArrayList
     ''' <summary>
     ''' Rebuilds quantity, price, supply amount and VAT for the active record. It starts from the
     ''' cell values, looks up the purchase source from the site or customer, and sends everything
-    ''' through make금액부가세. It calls wok only when a is True.
+    ''' through make금액부가세. It calls F다음칸이동 only when a is True.
     ''' </summary>
     Sub wqb(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx1") Then Exit Sub
 
         ' Every cell below is addressed through L1(r) or L2(r), using this r derived from the
         ' active row.
-        Dim r As Integer = woe(fpS.ActiveRowIndex)
+        Dim r As Integer = F줄번호(fpS.ActiveRowIndex)
         Dim dt As Integer
         Dim qmt As String = fpS.Cells(L2(r), f2.pos("자재분류코드", True, True)).Text
         ' An empty cell's Value converts to 0 as an Integer, and the checks below treat 0 as "not
@@ -91,8 +91,8 @@ Partial Public Class ILMAIN
         fpS.Cells(L2(r), f2.pos("단가", True, True)).Value = dan
         fpS.Cells(L2(r), f2.pos("공급가", True, True)).Text = gong
         fpS.Cells(L2(r), f2.pos("부가세", True, True)).Text = vat
-        wpp(r, True)
-        If a = True Then wok()
+        F행계산(r, True)
+        If a = True Then F다음칸이동()
     End Sub
     ''' <summary>
     ''' Runs only when en passes. It prices the record from its 재료 item and then writes the four
@@ -100,7 +100,7 @@ Partial Public Class ILMAIN
     ''' </summary>
     Sub wqc(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx4") Then
-            Dim r As Integer = woe(fpS.ActiveRowIndex)
+            Dim r As Integer = F줄번호(fpS.ActiveRowIndex)
             Dim reoXja As Integer = fpS.Cells(L1(r), f.pos("fobIG", True, True)).Value
             Dim IrmGB As Integer = fpS.Cells(L1(r), f.pos("fobRe", True, True)).Value
             Dim toXja As Integer = fpS.Cells(L1(r), f.pos("fobSD", True, True)).Value
@@ -149,13 +149,13 @@ Partial Public Class ILMAIN
             fpS.Cells(L2(r), f2.pos("단가", True, True)).Text = dan
             fpS.Cells(L2(r), f2.pos("공급가", True, True)).Text = gong
             fpS.Cells(L2(r), f2.pos("부가세", True, True)).Text = vat
-            wpp(r, True)
-            If a = True Then wok()
+            F행계산(r, True)
+            If a = True Then F다음칸이동()
         End If
     End Sub
     Sub wqd(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx5") Then
-            Dim r As Integer = woe(fpS.ActiveRowIndex)
+            Dim r As Integer = F줄번호(fpS.ActiveRowIndex)
             Dim qm, irmGB As Integer
             irmGB = fpS.Cells(L1(r), f.pos("fobIG", True, True)).Value
             Dim toXja As Integer = fpS.Cells(L1(r), f.pos("fobSD", True, True)).Value
@@ -179,9 +179,9 @@ Partial Public Class ILMAIN
                 Exit Sub
             End If
 
-            ' With no 구분 code, woh(False, False) runs and nothing is recomputed.
+            ' With no 구분 code, F다음줄이동(False, False) runs and nothing is recomputed.
             If irmGB = 0 Then
-                woh(False, False)
+                F다음줄이동(False, False)
                 Exit Sub
             End If
 
@@ -215,8 +215,8 @@ Partial Public Class ILMAIN
             fpS.Cells(L2(r), f2.pos("단가", True, True)).Text = TRA(dan, config.xxPICPR)
             fpS.Cells(L2(r), f2.pos("공급가", True, True)).Text = TRG(gong, config.xxPICGUM)
             fpS.Cells(L2(r), f2.pos("부가세", True, True)).Text = TRG(vat, config.xxPICGUM)
-            wpp(r, True)
-            If a = True Then wok()
+            F행계산(r, True)
+            If a = True Then F다음칸이동()
         End If
     End Sub
     ''' <summary>
@@ -226,7 +226,7 @@ Partial Public Class ILMAIN
     Sub wqe(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx6") Then Exit Sub
 
-        Dim r As Integer = woe(fpS.ActiveRowIndex)
+        Dim r As Integer = F줄번호(fpS.ActiveRowIndex)
         Dim irmGB As Integer = fpS.Cells(L1(r), f.pos("fobIG", True, True)).Value
         Dim Gubun2 As Integer = fpS.Cells(L1(r), f.pos("fobIY", True, True)).Value
         Dim qty As Decimal = drVAL(fpS.Cells(L2(r), f2.pos("수량", True, True)).Text, True)
@@ -274,49 +274,49 @@ Partial Public Class ILMAIN
                 End If
         End Select
         fpS.Cells(L2(r), f2.pos("부가세", True, True)).Text = vat
-        wpp(r, True)
-        If a = True Then wok()
+        F행계산(r, True)
+        If a = True Then F다음칸이동()
     End Sub
     ''' <summary>
-    ''' Marks the active record with a fixed status text in fobIC. A zero fobId calls woh(True,
-    ''' False) instead. With b False the mark is written only after wlk has been set.
+    ''' Marks the active record with a fixed status text in fobIC. A zero fobId calls F다음줄이동(True,
+    ''' False) instead. With b False the mark is written only after m변경됨 has been set.
     ''' </summary>
     Sub wqf(Optional a As Boolean = True, Optional b As Boolean = True)
         If en("8pOAumtjfrxFx2") Then Exit Sub
 
-        Dim r As Integer = woe(fpS.ActiveRowIndex)
+        Dim r As Integer = F줄번호(fpS.ActiveRowIndex)
         If fpS.Cells(L1(r), f.pos("fobId", True, True)).Value = 0 Then
-            woh(True, False)
+            F다음줄이동(True, False)
             Exit Sub
         End If
-        If b Or wlk Then
-            wlk = True
+        If b Or m변경됨 Then
+            m변경됨 = True
             fpS.Cells(L1(r), f.pos("fobIC", True, True)).Text = "IXWtxEdmtus"
-            wpp(r, True)
+            F행계산(r, True)
         End If
-        If a = True Then wok()
+        If a = True Then F다음칸이동()
     End Sub
     ''' <summary>
-    ''' Uses the same fobId check as wqf, but it always writes its own status text and sets wlk.
+    ''' Uses the same fobId check as wqf, but it always writes its own status text and sets m변경됨.
     ''' </summary>
     Sub wqg(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx3") Then
-            Dim r As Integer = woe(fpS.ActiveRowIndex)
+            Dim r As Integer = F줄번호(fpS.ActiveRowIndex)
             If fpS.Cells(L1(r), f.pos("fobId", True, True)).Value = 0 Then
-                woh(True, False)
+                F다음줄이동(True, False)
                 Exit Sub
             End If
-            wlk = True
+            m변경됨 = True
             fpS.Cells(L1(r), f.pos("fobIC", True, True)).Text = "9kCXXoU4Zmetud"
-            wpp(r, True)
-            If a = True Then wok()
+            F행계산(r, True)
+            If a = True Then F다음칸이동()
         End If
     End Sub
     ''' <summary>
     ''' Exports the stored rows as two sheet rows per entry: row 2j comes from wmc(j) and row 2j+1
     ''' from wmd(j). Three entries therefore give six rows.
     ''' </summary>
-    Private Sub wqh(sender As Object, e As System.EventArgs) Handles ctm화일쓰기.Click
+    Private Sub ctm화일쓰기_Click(sender As Object, e As System.EventArgs) Handles ctm화일쓰기.Click
         If en("cuhFpzpqlxmafoakTxhddprmf") Then
 
             ' This local fp hides the form's field, so the screen's grid is untouched. fpS still

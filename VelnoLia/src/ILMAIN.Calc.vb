@@ -9,11 +9,11 @@ Partial Public Class ILMAIN
     ''' and of the lower row L2(a) through f2. It exits unless the 매출코드 cell is at least 1, then
     ''' branches on the 품목코드 value p to fill account, amount and tag cells. After the branches it
     ''' writes six core values back to the upper row and applies the cfgFJUNINP5 mode. When b is
-    ''' True it compares those six values with a snapshot taken on entry, marks 적요 and sets wlk on
-    ''' any change, and refreshes totals through wmh.SCR_SUM, SCR_SUM전체재계산 and wnl; with b False
+    ''' True it compares those six values with a snapshot taken on entry, marks 적요 and sets m변경됨 on
+    ''' any change, and refreshes totals through m전표시트.SCR_SUM, SCR_SUM전체재계산 and F합계표시; with b False
     ''' none of that runs.
     ''' </summary>
-    Private Sub wpp(ByVal a As Integer, Optional b As Boolean = True)
+    Private Sub F행계산(ByVal a As Integer, Optional b As Boolean = True)
         Dim aa As Integer, ak() As String, q As Integer
         Dim p As Integer, ac As Integer, ad As Integer, ae As Integer, ag As Integer
         Dim n As Decimal, c As Decimal
@@ -65,7 +65,7 @@ Partial Public Class ILMAIN
         Select Case b
             Case True
                 If ac > 0 Then aa = CInt(DBUtil.GuraeRead(0, ac, False, False))
-                wmh.SCR_SUM("", a)
+                m전표시트.SCR_SUM("", a)
             Case Else '입력전
                 aa = -1
         End Select
@@ -214,8 +214,8 @@ Partial Public Class ILMAIN
                     fpS.Cells(L2(a), f2.pos("매출태그액", True, True)).Text = TRG(ame, xxPICVAT)
                 End If
 
-                ' OrElse and AndAlso short-circuit, so wmy is tested only for codes 1 to 4.
-                If util.ASCAN(New Integer() {10, 24, 25}, p) > -1 OrElse (util.ASCAN(New Integer() {1, 2, 3, 4}, p) > -1 AndAlso wmy = 0) Then
+                ' OrElse and AndAlso short-circuit, so m인쇄크기 is tested only for codes 1 to 4.
+                If util.ASCAN(New Integer() {10, 24, 25}, p) > -1 OrElse (util.ASCAN(New Integer() {1, 2, 3, 4}, p) > -1 AndAlso m인쇄크기 = 0) Then
                     fpS.Cells(L1(a), f.pos("BOXP수량", True, True)).Text = ""
                     fpS.Cells(L1(a), f.pos("박스입수량", True, True)).Value = 0
                 End If
@@ -289,12 +289,12 @@ Partial Public Class ILMAIN
             Next
             ' This runs after the write-back of nt, so the fixed message replaces the remark text
             ' whenever any of the six values changed.
-            If Lav = True Then wlk = True : fpS.Cells(L1(a), f.pos("적요", True, True)).Text = "적요란 텍스트는 이미 설정하신것입니다."
+            If Lav = True Then m변경됨 = True : fpS.Cells(L1(a), f.pos("적요", True, True)).Text = "적요란 텍스트는 이미 설정하신것입니다."
 
-            wmh.SCR_SUM("", a)
-            ' The row sum comes first, then the full recalculation, then wnl.
-            wmh.SCR_SUM전체재계산()
-            wnl()
+            m전표시트.SCR_SUM("", a)
+            ' The row sum comes first, then the full recalculation, then F합계표시.
+            m전표시트.SCR_SUM전체재계산()
+            F합계표시()
         End If
     End Sub
 

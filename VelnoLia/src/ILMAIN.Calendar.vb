@@ -93,19 +93,19 @@ Partial Public Class ILMAIN
     End Sub
 
     Private Sub dt날짜_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dt날짜.ValueChanged
-        If wlm Then
+        If m전표입력사용중 Then
             ' mDate still holds the previous date here, because it is only reassigned after the
             ' checks below.
-            If wlk AndAlso wnp(CTOD(mDate)) = False Then
+            If m변경됨 AndAlso F일자확인(CTOD(mDate)) = False Then
                 SIGN("자료내용 점검요망" + ENT2 + "전표판에서 추후 검토 바랍니다.", 2, , True, False, True)
-                wlk = False
+                m변경됨 = False
             End If
 
             Dim DB As OleDbConnection = New OleDbConnection(ConnStr)
             DB.Open()
             ' Each of the three checks below resets the picker to x가상시계 and sets wlp. Assigning
             ' Value inside this handler raises ValueChanged again for the reset date.
-            If woc(DB) Then
+            If F저장(DB) Then
                 ' For example, with svDAY_OVER of 3 and x가상시계 on the 10th, a date on the 14th is
                 ' rejected.
                 If dt날짜.Value.Date > x가상시계.AddDays(svDAY_OVER) Or dt날짜.Value.Year < svSTARTYEAR Then
@@ -123,19 +123,19 @@ Partial Public Class ILMAIN
                         wlp = True
                     End If
                 End If
-                If wnq(True) = False Then
+                If F날짜선택확인(True) = False Then
                     dt날짜.Value = x가상시계
                     wlp = True
                 End If
-                wmx.F달력표시(dt날짜.Value, False, False)
+                m달력그리드.F달력표시(dt날짜.Value, False, False)
                 mDate = DTOC(dt날짜.Value, False, 0)
                 F작업화면표시(True)
             Else
-                ' When woc fails, the picker goes back to the date held in mDate and the screen
+                ' When F저장 fails, the picker goes back to the date held in mDate and the screen
                 ' returns to input mode.
                 dt날짜.Value = CTOD(YEAR4(mDate))
-                wmx.F달력표시(dt날짜.Value, False, False)
-                woh(True, True)
+                m달력그리드.F달력표시(dt날짜.Value, False, False)
+                F다음줄이동(True, True)
             End If
             DB.Close()
         End If
@@ -145,9 +145,9 @@ Partial Public Class ILMAIN
     End Sub
 
     Private Sub Fp달력_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fp달력.SizeChanged
-        ' SizeChanged can fire before wmx is assigned.
-        If wmx Is Nothing Then Exit Sub
-        wmx.F달력SizeChanged()
+        ' SizeChanged can fire before m달력그리드 is assigned.
+        If m달력그리드 Is Nothing Then Exit Sub
+        m달력그리드.F달력SizeChanged()
     End Sub
 
     Private Sub Fp달력_CellClick(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp달력.CellClick
@@ -160,17 +160,17 @@ Partial Public Class ILMAIN
         lnRow = e.Row
         lnCol = e.Column
 
-        ldX = CTOD(wmx.a날짜(lnRow, lnCol))
-        If wnp(ldX) = False Then
+        ldX = CTOD(m달력그리드.a날짜(lnRow, lnCol))
+        If F일자확인(ldX) = False Then
             ' A rejected month redraws the calendar at the picker's current date and leaves mDate
             ' unchanged.
-            wmx.F달력표시(dt날짜.Value, True, False)   '초점 원상회복을 위해 달력을 이니시 한다
+            m달력그리드.F달력표시(dt날짜.Value, True, False)   '초점 원상회복을 위해 달력을 이니시 한다
             Exit Sub
         End If
 
-        ' The flag on wmx is raised before the picker changes, so the ValueChanged that follows
+        ' The flag on m달력그리드 is raised before the picker changes, so the ValueChanged that follows
         ' runs with it set.
-        wmx.is날짜이벤트금지 = True
+        m달력그리드.is날짜이벤트금지 = True
         dt날짜.Value = ldX
 
         F달력선택()
@@ -207,20 +207,20 @@ Partial Public Class ILMAIN
     End Sub
 
     ''' <summary>
-    ''' When wll is set, this reads the customer and four prices from the active customer row and
+    ''' When m로드완료 is set, this reads the customer and four prices from the active customer row and
     ''' writes them back through f2 positions. The mapping is 원료단가 to 관리비, 거래처단가 to 거래처제조단가, 제조단가 to
-    ''' 원료단가 and 거래처제조단가 to 제조단가. wpp then runs on the row.
+    ''' 원료단가 and 거래처제조단가 to 제조단가. F행계산 then runs on the row.
     ''' </summary>
     Private Sub wpl()
-        If wlm = False Then Exit Sub
+        If m전표입력사용중 = False Then Exit Sub
 
         Dim _Row As Integer
         Dim _Col As Integer
 
-        _Row = woe(fpS.ActiveRowIndex)
+        _Row = F줄번호(fpS.ActiveRowIndex)
         _Col = fpS.ActiveColumnIndex
 
-        If wll Then
+        If m로드완료 Then
             Dim GCust As Integer
             Dim GCB As Decimal              '원료단가
             Dim GCC As Decimal              '제조단가
@@ -245,7 +245,7 @@ Partial Public Class ILMAIN
             fpS.Cells(L2(_Row), f2.pos("거래처그리드-제조단가", True, True)).Text = GAC
 
 
-            wpp(_Row, True)
+            F행계산(_Row, True)
         End If
 
     End Sub
@@ -263,7 +263,7 @@ Partial Public Class ILMAIN
     Private Sub bt상호_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt상호.Click
         Dim 결과 As Object()
 
-        If wlm = False Then Exit Sub
+        If m전표입력사용중 = False Then Exit Sub
 
         ' The grid row is restored before the customer changes.
         wpl()
@@ -305,8 +305,8 @@ Partial Public Class ILMAIN
                 Exit Sub
             End If
 
-            wpo(DB, "")
-            wnj(DB, True)
+            F전표읽기(DB, "")
+            F전표입력사용(DB, True)
 
             DB.Close()
 

@@ -2,32 +2,32 @@ Imports FarPoint.Win.Spread
 Partial Public Class ILMAIN
     Inherits System.Windows.Forms.Form
 
-    Private Sub wra( _
+    Private Sub ctm복사쓰기앞_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm복사쓰기앞.Click
-        ' The two copy handlers differ only in the mode string given to wql: "Copy" here, "Copy2"
-        ' in wrb.
-        wql(wmc, wmd, "Copy", False)
+        ' The two copy handlers differ only in the mode string given to F줄삽입: "Copy" here, "Copy2"
+        ' in ctm복사쓰기뒤_Click.
+        F줄삽입(wmc, wmd, "Copy", False)
     End Sub
-    Private Sub wrb( _
+    Private Sub ctm복사쓰기뒤_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm복사쓰기뒤.Click
-        wql(wmc, wmd, "Copy2", False)
+        F줄삽입(wmc, wmd, "Copy2", False)
     End Sub
-    Private Sub wrc( _
+    Private Sub ctm리스트취소_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm리스트취소.Click
-        ' Cancelling the list and cancelling recent trades (wrt) both make the same woh(True,
+        ' Cancelling the list and cancelling recent trades (ctm최근거래취소_Click) both make the same F다음줄이동(True,
         ' True) call.
-        woh(True, True)
+        F다음줄이동(True, True)
     End Sub
-    Private Sub wrd( _
+    Private Sub ctm전표수정내역조회_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm전표수정내역조회.Click
         ' The voucher history opens only when the check for code 10052 returns False.
         If ILUTIL.gCODE_CHECK_CONT(10052) Then Return
         Dim n As Integer
-        n = woe(fpS.ActiveRowIndex)
+        n = F줄번호(fpS.ActiveRowIndex)
         Dim mJun As String
         ' The voucher number is read as text, because only the part after its '-' is used.
         mJun = fpS.Cells(L2(n), f2.pos("전표번호", True, True)).Text
@@ -43,7 +43,7 @@ Partial Public Class ILMAIN
             util.SIGN("선택한 전표번호는 수정내역 조회가 불가능한 형식입니다.", 2, "전표번호 확인바람", True, False, True)
         End If
     End Sub
-    Private Sub wre( _
+    Private Sub ctm전표삭제내역조회_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm전표삭제내역조회.Click
         Dim d As New Jun_History
@@ -51,7 +51,7 @@ Partial Public Class ILMAIN
         ' entries whose 수정일자 equals the screen's mDate and whose 수정구분 is not 1.
         d.F전표히스토리인쇄(-1, "수정일자=" & mDate & " AND 수정구분<>1", "")
     End Sub
-    Private Sub wrf( _
+    Private Sub ctm거래처최근거래_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm거래처최근거래.Click
         ' Each lookup handler first checks its own menu code. This one continues only when the
@@ -59,7 +59,7 @@ Partial Public Class ILMAIN
         If Not ILUTIL.gCODE_CHECK_CONT(10056) Then Return
         Dim i As Integer
         Dim n As Integer
-        n = woe(fpS.ActiveRowIndex)
+        n = F줄번호(fpS.ActiveRowIndex)
         ' The value in the output-customer cell is used as an integer code. Zero or a negative
         ' value means no customer, and the notice in the Else branch is shown.
         i = fpS.Cells(L1(n), f.pos("출력거래처코드", True, True)).Value
@@ -74,14 +74,14 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrg( _
+    Private Sub ctm품목최근거래_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm품목최근거래.Click
         If Not ILUTIL.gCODE_CHECK_CONT(10060) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         ' The item code alone decides whether the item history opens. The customer column is read
         ' but is not used to open the form.
         j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
@@ -95,21 +95,21 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrh( _
+    Private Sub ctm거래처품목최근거래_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm거래처품목최근거래.Click
         If Not ILUTIL.gCODE_CHECK_CONT(10064) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
         ' Both the customer code and the item code must be positive. If either is zero, the
         ' combined lookup is refused with the notice below.
         If i > 0 And j > 0 Then
             Cursor.Current = Cursors.WaitCursor
-            ' GUR_HIS gets a nonzero second argument here, while the customer-only history (wrf)
+            ' GUR_HIS gets a nonzero second argument here, while the customer-only history (ctm거래처최근거래_Click)
             ' passes 0.
             Dim d As New GUR_HIS(i, j)
             d.MinimizeBox = False
@@ -118,7 +118,7 @@ Partial Public Class ILMAIN
             util.SIGN("특정거래처의 특정품목을 한번에 조회하실 수 없습니다.", 2, "전환 후 확인바람", True, False, True)
         End If
     End Sub
-    Private Sub wri( _
+    Private Sub ctm거래처원장_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm거래처원장.Click
         ' The customer ledger opens only when the check for code 10068 returns False.
@@ -126,7 +126,7 @@ Partial Public Class ILMAIN
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("거래처ID", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
         If i > 0 Then
@@ -141,14 +141,14 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrj( _
+    Private Sub ctm품목원장_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm품목원장.Click
         If Not ILUTIL.gCODE_CHECK_CONT(10072) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
         If j > 0 Then
@@ -163,14 +163,14 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrk( _
+    Private Sub ctm거래처조회_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm거래처조회.Click
         If Not ILUTIL.gCODE_CHECK_CONT(10076) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("거래처ID", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
         If i > 0 Then
@@ -184,19 +184,19 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrl( _
+    Private Sub ctm품목조회_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm품목조회.Click
         If Not ILUTIL.gCODE_CHECK_CONT(10080) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
         If j > 0 Then
             Dim d As Form
-            ' Item forms come from MainUt.F품목화면 in the same way: "품목조회" views and "품목수정" (wrn)
+            ' Item forms come from MainUt.F품목화면 in the same way: "품목조회" views and "품목수정" (ctm품목수정_Click)
             ' edits.
             d = MainUt.F품목화면("품목조회", j, False)
             d.MinimizeBox = False
@@ -205,14 +205,14 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrm( _
+    Private Sub ctm거래처수정_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm거래처수정.Click
         If Not ILUTIL.gCODE_CHECK_CONT(10084) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("거래처ID", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
         If i > 0 Then
@@ -224,14 +224,14 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrn( _
+    Private Sub ctm품목수정_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm품목수정.Click
         If Not ILUTIL.gCODE_CHECK_CONT(10088) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("출력거래처코드", True, True)).Value
         If j > 0 Then
@@ -243,13 +243,13 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 품목이 없습니다.", 2, "품목을 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wro( _
+    Private Sub ctm대체거래처수정_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm대체거래처수정.Click
         If ILUTIL.gCODE_CHECK_CONT(10092) Then Return
         Dim i As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         ' The substitute-customer handlers take their code from the 대체거래처 column instead of
         ' 출력거래처코드. Otherwise they mirror the customer handlers.
         i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
@@ -262,13 +262,13 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrp( _
+    Private Sub ctm대체거래처조회_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm대체거래처조회.Click
         If ILUTIL.gCODE_CHECK_CONT(10096) Then Return
         Dim i As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
         If i > 0 Then
             Dim d As Form
@@ -279,14 +279,14 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrq( _
+    Private Sub ctm대체거래처원장_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm대체거래처원장.Click
         ' The substitute-customer ledger continues only when the check for 10100 returns True.
         If Not ILUTIL.gCODE_CHECK_CONT(10100) Then Return
         Dim i As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
         If i > 0 Then
             Dim d As New GURMAN
@@ -298,13 +298,13 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrr( _
+    Private Sub ctm대체거래처최근거래_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm대체거래처최근거래.Click
         If ILUTIL.gCODE_CHECK_CONT(10104) Then Return
         Dim i As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
         If i > 0 Then
             Cursor.Current = Cursors.WaitCursor
@@ -315,17 +315,17 @@ Partial Public Class ILMAIN
             util.SIGN("선택하신 거래처가 없습니다.", 2, "거래처를 선택바람", True, False, True)
         End If
     End Sub
-    Private Sub wrs( _
+    Private Sub ctm대체거래처품목최근거래_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm대체거래처품목최근거래.Click
         If ILUTIL.gCODE_CHECK_CONT(10108) Then Return
         Dim i As Integer
         Dim j As Integer
         Dim m As Integer
-        m = woe(fpS.ActiveRowIndex)
+        m = F줄번호(fpS.ActiveRowIndex)
         j = fpS.Cells(L1(m), f.pos("품목코드", True, True)).Value
         i = fpS.Cells(L1(m), f.pos("대체거래처", True, True)).Value
-        ' As in wrh, both codes must be positive, but the customer here is the substitute
+        ' As in ctm거래처품목최근거래_Click, both codes must be positive, but the customer here is the substitute
         ' customer.
         If i > 0 And j > 0 Then
             Cursor.Current = Cursors.WaitCursor
@@ -336,43 +336,43 @@ Partial Public Class ILMAIN
             util.SIGN("특정거래처의 특정품목을 한번에 조회하실 수 없습니다.", 2, "전환 후 확인바람", True, False, True)
         End If
     End Sub
-    Private Sub wrt( _
+    Private Sub ctm최근거래취소_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm최근거래취소.Click
-        woh(True, True)
+        F다음줄이동(True, True)
     End Sub
-    Private Sub wru( _
+    Private Sub ctm작업전환1_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm작업전환1.Click
-        ' The menu item's caption is the mode key. wrx matches it against "전표일자", "거래처", "전표번호"
+        ' The menu item's caption is the mode key. F작업전환 matches it against "전표일자", "거래처", "전표번호"
         ' and "거래처전표번호".
-        wrx(ctm작업전환1.Text)
+        F작업전환(ctm작업전환1.Text)
     End Sub
-    Private Sub wrv( _
+    Private Sub ctm작업전환2_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm작업전환2.Click
-        wrx(ctm작업전환2.Text)
+        F작업전환(ctm작업전환2.Text)
     End Sub
-    Private Sub wrw( _
+    Private Sub ctm작업전환3_Click( _
     ByVal a As System.Object, _
     ByVal b As System.EventArgs) Handles ctm작업전환3.Click
-        wrx(ctm작업전환3.Text)
+        F작업전환(ctm작업전환3.Text)
     End Sub
-    Private Sub wrx( _
+    Private Sub F작업전환( _
     ByVal a As String)
         ' Switches the entry mode to the one named by a, taking its customer and voucher number
         ' from the selected row. Runs only when the check for code 10112 returns True.
         If Not ILUTIL.gCODE_CHECK_CONT(10112) Then Return
-        ' A failed same-day check only warns and clears wlk. The switch still goes ahead.
-        If wlk AndAlso Not wnp(util.CTOD(Me.mDate)) Then
+        ' A failed same-day check only warns and clears m변경됨. The switch still goes ahead.
+        If m변경됨 AndAlso Not F일자확인(util.CTOD(Me.mDate)) Then
             util.SIGN("당일 자료가 아닙니다", 2, "확인바람", True, False, True)
-            wlk = False
+            m변경됨 = False
         End If
-        ' A connection is opened just for woc. If woc returns False, the switch is abandoned.
+        ' A connection is opened just for F저장. If F저장 returns False, the switch is abandoned.
         ' Either way, the connection is closed before any cell is read.
         Dim cn As New OleDb.OleDbConnection(config.ConnStr)
         cn.Open()
-        If Not woc(cn) Then
+        If Not F저장(cn) Then
             cn.Close()
             Return
         End If
@@ -380,13 +380,13 @@ Partial Public Class ILMAIN
         ' Customer ID, customer name and voucher number are all read from the selected row up
         ' front. Each case then uses only the values it needs.
         Dim 행 As Integer, 거래처 As Integer, 거래처명 As String, 전표번호 As Integer
-        행 = woe(fpS.ActiveRowIndex)
+        행 = F줄번호(fpS.ActiveRowIndex)
         With fpS
             거래처 = .Cells(L1(행), f.pos("거래처ID", True, True)).Value
             거래처명 = .Cells(L1(행), f.pos("거래처", True, True)).Text
             전표번호 = .Cells(L1(행), f.pos("전표번호", True, True)).Value
         End With
-        wlx = True
+        m선택전표읽기 = True
         Dim n As Integer
         Select Case a
         ' Date mode needs no row data, so only n is set.
@@ -455,7 +455,7 @@ Partial Public Class ILMAIN
     End Sub
 
     ''' <summary>
-    ''' Paste and file writing need entries in the copy buffer wmc, as wnj sets them.
+    ''' Paste and file writing need entries in the copy buffer wmc, as F전표입력사용 sets them.
     ''' </summary>
     Private Sub ct리스트_Popup(ByVal a As Object, ByVal b As System.EventArgs) Handles ct리스트.Popup
         ctm붙여넣기.Enabled = ctm복사읽기.Enabled AndAlso wmc IsNot Nothing AndAlso wmc.Count > 0
@@ -463,15 +463,15 @@ Partial Public Class ILMAIN
     End Sub
 
     ''' <summary>
-    ''' After a Yes the edits not yet saved are dropped and the entries are read again through wpo.
+    ''' After a Yes the edits not yet saved are dropped and the entries are read again through F전표읽기.
     ''' </summary>
     Private Sub ctm다시읽기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm다시읽기.Click
         If MsgBox("전표를 다시 읽으시겠습니까?", MsgBoxStyle.YesNo, "다시읽기") = MsgBoxResult.No Then Exit Sub
-        wlk = False
+        m변경됨 = False
         Dim cn As New OleDb.OleDbConnection(config.ConnStr)
         Try
             cn.Open()
-            wpo(cn, "") : wnj(cn, True)
+            F전표읽기(cn, "") : F전표입력사용(cn, True)
         Finally
             cn.Close()
         End Try
@@ -482,7 +482,7 @@ Partial Public Class ILMAIN
     ''' entry; wno then numbers and prepares the entries from there on.
     ''' </summary>
     Private Sub ctm빈줄삽입_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm빈줄삽입.Click
-        Dim n As Integer = woe(fpS.ActiveRowIndex)
+        Dim n As Integer = F줄번호(fpS.ActiveRowIndex)
         fpS.AddRows(L1(n), 2)
         Dim cn As New OleDb.OleDbConnection(config.ConnStr)
         Try
@@ -491,8 +491,8 @@ Partial Public Class ILMAIN
         Finally
             cn.Close()
         End Try
-        wlk = True
-        woi(n)
+        m변경됨 = True
+        F줄이동(n)
     End Sub
 
     ''' <summary>
@@ -501,12 +501,12 @@ Partial Public Class ILMAIN
     ''' row, the active entry when none is selected.
     ''' </summary>
     Private Function F범위(ByVal a As Object) As Integer()
-        Dim n As Integer = woe(fpS.ActiveRowIndex)
+        Dim n As Integer = F줄번호(fpS.ActiveRowIndex)
         If a Is ctm삭제처음부터 Or a Is ctm복사읽기처음부터 Then Return New Integer() {0, n}
-        If a Is ctm삭제끝까지 Or a Is ctm복사읽기끝까지 Then Return New Integer() {n, wof() - 1}
-        If a Is ctm삭제전체 Or a Is ctm복사읽기전체 Then Return New Integer() {0, wof() - 1}
+        If a Is ctm삭제끝까지 Or a Is ctm복사읽기끝까지 Then Return New Integer() {n, F줄수() - 1}
+        If a Is ctm삭제전체 Or a Is ctm복사읽기전체 Then Return New Integer() {0, F줄수() - 1}
         Dim 시작 As Integer = -1, 끝 As Integer = -1
-        For mR As Integer = 0 To wof() - 1
+        For mR As Integer = 0 To F줄수() - 1
             If fpS.IsSelected(L1(mR), 0) Or fpS.IsSelected(L2(mR), 0) Then
                 If 시작 = -1 Then 시작 = mR
                 끝 = mR
@@ -530,7 +530,7 @@ Partial Public Class ILMAIN
 
     ''' <summary>
     ''' Fills the copy buffer with the covered entries: wmc gets their first rows and wmd their
-    ''' second rows, which the paste items and wqh read.
+    ''' second rows, which the paste items and ctm화일쓰기_Click read.
     ''' </summary>
     Private Sub ctm복사읽기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm복사읽기선택.Click, ctm복사읽기처음부터.Click, ctm복사읽기끝까지.Click, ctm복사읽기전체.Click
         Dim r() As Integer = F범위(a)
@@ -542,26 +542,26 @@ Partial Public Class ILMAIN
     End Sub
 
     ''' <summary>
-    ''' Removes the covered entries after a Yes. Their rows go to wna and wnb, the pair that
+    ''' Removes the covered entries after a Yes. Their rows go to m삭제L1자료 and m삭제L2자료, the pair that
     ''' m삭제취소종료처리 takes.
     ''' </summary>
     Private Sub ctm삭제_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm삭제선택.Click, ctm삭제처음부터.Click, ctm삭제끝까지.Click, ctm삭제전체.Click, bt삭제.Click
-        If wof() = 0 Then Exit Sub
+        If F줄수() = 0 Then Exit Sub
         Dim r() As Integer = F범위(a)
         If MsgBox("선택된 행을 삭제하시겠습니까?", MsgBoxStyle.YesNo, "확인") = MsgBoxResult.No Then Exit Sub
         For mR As Integer = r(1) To r(0) Step -1
-            wna.Add(F행자료(L1(mR), False))
-            wnb.Add(F행자료(L2(mR), False))
+            m삭제L1자료.Add(F행자료(L1(mR), False))
+            m삭제L2자료.Add(F행자료(L2(mR), False))
             fpS.RemoveRows(L1(mR), 2)
         Next
         fpS.ClearSelection()
-        wlk = True
-        If wof() = 0 Then wnm(wml, True)
-        If wof() > 0 Then woi(Math.Min(r(0), wof() - 1))
+        m변경됨 = True
+        If F줄수() = 0 Then F줄추가(m거래처키강제, True)
+        If F줄수() > 0 Then F줄이동(Math.Min(r(0), F줄수() - 1))
     End Sub
 
     ''' <summary>
-    ''' Reads a sheet file that wqh wrote back into the copy buffer: even rows into wmc, odd rows into
+    ''' Reads a sheet file that ctm화일쓰기_Click wrote back into the copy buffer: even rows into wmc, odd rows into
     ''' wmd, over the columns of this sheet.
     ''' </summary>
     Private Sub ctm화일읽기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm화일읽기.Click

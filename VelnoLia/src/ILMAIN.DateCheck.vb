@@ -13,7 +13,7 @@ Partial Public Class ILMAIN
     ''' Returns True when 접수일자 passes every check; a refusal returns False after showing one message
     ''' and leaves the picker unchanged.
     ''' </summary>
-    Private Function wnp(ByVal 접수일자 As Date) As Boolean
+    Private Function F일자확인(ByVal 접수일자 As Date) As Boolean
 
         ' When e6EgGHlmH(9848) is True, every date is refused before any permission or database
         ' work.
@@ -158,7 +158,7 @@ Partial Public Class ILMAIN
     ''' Checks the dt날짜 picker value with the same rules except the same-day count; msg decides
     ''' whether a refusal also resets the picker and calendar.
     ''' </summary>
-    Private Function wnq(Optional msg As Boolean = True) As Boolean
+    Private Function F날짜선택확인(Optional msg As Boolean = True) As Boolean
 
         Dim cret As Boolean
         Dim ret As Boolean
@@ -185,7 +185,7 @@ Partial Public Class ILMAIN
         End If
 
         If ChkPass(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1852304), 28, "") = False Then
-            ' The same nested windows as in wnp apply, measured from x가상시계; every refusal sets
+            ' The same nested windows as in F일자확인 apply, measured from x가상시계; every refusal sets
             ' ret False and jumps to the shared exit.
             If (dt날짜.Value.Date <= x가상시계.AddDays(-1).Date) Then
                 SIGN(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1852312), 2, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1852350), True, False, True)
@@ -267,7 +267,7 @@ Partial Public Class ILMAIN
             ' The picker goes back to the x가상시계 day and the calendar is redrawn from that value,
             ' so the picker and calendar show the same date.
             dt날짜.Value = x가상시계.Date
-            wmx.F달력표시(dt날짜.Value, True, False)
+            m달력그리드.F달력표시(dt날짜.Value, True, False)
             Return False
         End If
 

@@ -4,19 +4,19 @@ Partial Public Class ILMAIN
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' wnl adds these opening amounts to the day's totals in wmh to get the closing balance.
+    ''' F합계표시 adds these opening amounts to the day's totals in m전표시트 to get the closing balance.
     ''' </summary>
-    Dim wli, wmo As Decimal '--> 미수전일액,매입전일액
+    Dim m미수전일액, m매입전일액 As Decimal '--> 미수전일액,매입전일액
     ''' <summary>
-    ''' Entry index that the last non-reset wnn call highlighted, so that a later wnn(True) call
+    ''' Entry index that the last non-reset F현재줄표시 call highlighted, so that a later F현재줄표시(True) call
     ''' knows which entry to repaint white.
     ''' </summary>
-    Dim wmg As Integer
+    Dim m강조줄 As Integer
     ''' <summary>
-    ''' Holds the day's totals that wnl formats into the labels, such as RSUMEX, RSUMVAT, RSUMIN,
+    ''' Holds the day's totals that F합계표시 formats into the labels, such as RSUMEX, RSUMVAT, RSUMIN,
     ''' RGIN and RSUMBI.
     ''' </summary>
-    Dim wmh As TIOSHEET
+    Dim m전표시트 As TIOSHEET
 
     '    GREEN   :   거래처명         매출    입금        매출        입금     매입        출금       매입       출금         계 
     '    YELLOW  :   순번        전일미수액   매출      매출부가세   입금     현금매입     출금     매입부가세    경비     금일미수액
@@ -24,41 +24,41 @@ Partial Public Class ILMAIN
     '    WHITE   :   사원번호  사원명    과세매출     비과세매출   부가세    합계        외화매입   매입부가세 매입합계    총비용
 
     '메모 입력 textbox
-    Dim wmn As FarPoint.Win.Spread.CellType.GeneralEditor
+    Dim m메모편집 As FarPoint.Win.Spread.CellType.GeneralEditor
 
     ''' <summary>
-    ''' Fills every summary label from wli, wmo and wmh. Each amount is formatted through util.TRG
+    ''' Fills every summary label from m미수전일액, m매입전일액 and m전표시트. Each amount is formatted through util.TRG
     ''' with xxPICGUM, so the labels must be refreshed after those values change.
     ''' </summary>
-    Private Sub wnl()
+    Private Sub F합계표시()
         Select Case mCustKey
             Case "102", "101" '-=외상매출금(입금) , 미수금변제(입금)=-
                 lb전일.Text = "전 일 미 수"
-                lb전일액.Text = util.TRG(wli, xxPICGUM)
+                lb전일액.Text = util.TRG(m미수전일액, xxPICGUM)
                 ' Whichever branch runs replaces the caption and amount set just above: when
                 ' GuraeRead returns 0 for a positive mCust the caption becomes 전 일 시 제, and
                 ' otherwise both labels are blanked.
                 If mCust > 0 AndAlso DBUtil.GuraeRead("사업자번호", mCust, False, False) = 0 Then
                     lb전일.Text = "전 일 시 제"
-                    lb전일액.Text = util.TRG(wli, xxPICGUM)
+                    lb전일액.Text = util.TRG(m미수전일액, xxPICGUM)
                 Else
                     lb전일.Text = "" : lb전일액.Text = ""
                 End If
                 lb발생.Text = "매 출 발 생"
-                lb발생액.Text = util.TRG(wmh.RCUSTJAN, xxPICGUM)
+                lb발생액.Text = util.TRG(m전표시트.RCUSTJAN, xxPICGUM)
                 lb금일.Text = "금 일 미 수"
                 ' The closing receivable is the opening amount plus the day's RCUSTJAN, e.g.
                 ' 100,000 + 30,000 = 130,000.
-                lb금일액.Text = util.TRG(wli + wmh.RCUSTJAN, xxPICGUM)
+                lb금일액.Text = util.TRG(m미수전일액 + m전표시트.RCUSTJAN, xxPICGUM)
             Case "201", "203" '-=외상매입금(출금) , 미지급금변제(출금)=-
                 lb전일.Text = "전 일 미 지 급"
-                lb전일액.Text = util.TRG(wmo, xxPICGUM)
+                lb전일액.Text = util.TRG(m매입전일액, xxPICGUM)
                 lb발생.Text = "매 입 발 생"
-                lb발생액.Text = util.TRG(wmh.RSUM, xxPICGUM)
-                ' Only key "201" shows a closing payable (wmo + RSUM); "203" blanks it.
+                lb발생액.Text = util.TRG(m전표시트.RSUM, xxPICGUM)
+                ' Only key "201" shows a closing payable (m매입전일액 + RSUM); "203" blanks it.
                 If mCustKey = "201" Then
                     lb금일.Text = "금 일 잔 액"
-                    lb금일액.Text = util.TRG(wmo + wmh.RSUM, xxPICGUM)
+                    lb금일액.Text = util.TRG(m매입전일액 + m전표시트.RSUM, xxPICGUM)
                 Else
                     lb금일.Text = "" : lb금일액.Text = ""
                 End If
@@ -74,37 +74,37 @@ Partial Public Class ILMAIN
         lb매출.Text = "매          출"
         lb매출합계.Text = "합           계"
         lb매출부가세.Text = "부   가     세"
-        lb매출액.Text = util.TRG(wmh.RSUMEX, xxPICGUM)
+        lb매출액.Text = util.TRG(m전표시트.RSUMEX, xxPICGUM)
         ' The sales total is the net amount plus VAT, e.g. 100,000 + 10,000 = 110,000.
-        lb매출합계액.Text = util.TRG(wmh.RSUMEX + wmh.RSUMVAT, xxPICGUM)
-        lb매출부가세액.Text = util.TRG(wmh.RSUMVAT, xxPICGUM)
+        lb매출합계액.Text = util.TRG(m전표시트.RSUMEX + m전표시트.RSUMVAT, xxPICGUM)
+        lb매출부가세액.Text = util.TRG(m전표시트.RSUMVAT, xxPICGUM)
         '-----------------------------------------------------------------------------------
         lb매입.Text = "매          입"
         lb매입합계.Text = "합            계"
         lb매입부가세.Text = "부     가      세"
-        lb매입액.Text = util.TRG(wmh.RSUMIN, xxPICGUM)
+        lb매입액.Text = util.TRG(m전표시트.RSUMIN, xxPICGUM)
         ' The purchase total adds RSUMIBVAT to RSUMIN in the same way the sales total adds VAT.
-        lb매입합계액.Text = util.TRG(wmh.RSUMIN + wmh.RSUMIBVAT, xxPICGUM)
-        lb매입부가세액.Text = util.TRG(wmh.RSUMIBVAT, xxPICGUM)
+        lb매입합계액.Text = util.TRG(m전표시트.RSUMIN + m전표시트.RSUMIBVAT, xxPICGUM)
+        lb매입부가세액.Text = util.TRG(m전표시트.RSUMIBVAT, xxPICGUM)
         '-----------------------------------------------------------------------------------
         lb입금.Text = "입          금"
-        lb입금액.Text = util.TRG(wmh.RGIN, xxPICGUM)
+        lb입금액.Text = util.TRG(m전표시트.RGIN, xxPICGUM)
         lb출금.Text = "출          금"
-        lb출금액.Text = util.TRG(wmh.RGOUT, xxPICGUM)
+        lb출금액.Text = util.TRG(m전표시트.RGOUT, xxPICGUM)
         '-----------------------------------------------------------------------------------
         lb경비.Text = "경비소모액(점심.기타포함)"
-        lb경비액.Text = util.TRG(wmh.RSUMBI, xxPICGUM)
+        lb경비액.Text = util.TRG(m전표시트.RSUMBI, xxPICGUM)
     End Sub
 
     ''' <summary>
     ''' Adds wCount entries to the sheet; each entry takes two sheet rows, so wCount = 3 adds 6
     ''' rows.
     ''' </summary>
-    Private Sub wnm(ByVal wCount As Integer, Optional ByVal wSave As Boolean = True)
+    Private Sub F줄추가(ByVal wCount As Integer, Optional ByVal wSave As Boolean = True)
         Dim wPos As Integer, wCon As OleDb.OleDbConnection
-        ' wof() is read before RowCount grows, so wno receives the value from before the new rows
+        ' F줄수() is read before RowCount grows, so wno receives the value from before the new rows
         ' were added.
-        wPos = wof()
+        wPos = F줄수()
         With fpS
             .RowCount += (wCount * 2) '----> 1줄추가 -(2줄) 
         End With
@@ -121,34 +121,34 @@ Partial Public Class ILMAIN
     End Sub
 
     ''' <summary>
-    ''' With wfg True it resets the colours of entry wmg. Otherwise it highlights the active entry
+    ''' With wfg True it resets the colours of entry m강조줄. Otherwise it highlights the active entry
     ''' and cell, and opens the editor when the column allows it.
     ''' </summary>
-    Private Sub wnn(Optional ByVal wfg As Boolean = False)
+    Private Sub F현재줄표시(Optional ByVal wfg As Boolean = False)
         Dim wRow, wRow2, wCol As Integer
         wRow = fpS.ActiveRowIndex
         wCol = fpS.ActiveColumnIndex
-        wRow2 = woe(wRow)
+        wRow2 = F줄번호(wRow)
         ' Even sheet rows map to column-header row 0 and odd rows to header row 1, matching the
         ' two header lines that each entry spans.
         Dim wCol2 As Integer = IIf(util.drMOD(wRow, 2) = 0, 0, 1)
         ' With no entries nothing is coloured or edited.
-        If wof() = 0 Then Exit Sub
+        If F줄수() = 0 Then Exit Sub
         If wfg Then '--> 총건수에서.. 포커스설정시
             ' An index left past the last entry, e.g. after rows were removed, falls back to 0 so
             ' the repaint stays inside the sheet.
-            If wmg > wof() - 1 Then wmg = 0
-            fpS.Cells(L1(wmg), 0, L1(wmg), f2.pos("순번", True, True)).BackColor = Color.White
-            fpS.Cells(L2(wmg), 0, L2(wmg), f2.pos("사원번호", True, True)).BackColor = Color.White
-            fpS.RowHeader.Cells(L1(wmg), 0).ForeColor = fpS.ActiveSkin.HeaderForeColor
+            If m강조줄 > F줄수() - 1 Then m강조줄 = 0
+            fpS.Cells(L1(m강조줄), 0, L1(m강조줄), f2.pos("순번", True, True)).BackColor = Color.White
+            fpS.Cells(L2(m강조줄), 0, L2(m강조줄), f2.pos("사원번호", True, True)).BackColor = Color.White
+            fpS.RowHeader.Cells(L1(m강조줄), 0).ForeColor = fpS.ActiveSkin.HeaderForeColor
             fpS.ColumnHeader.Cells(0, 0, 1, f2.pos("순번", True, True)).ForeColor = fpS.ActiveSkin.HeaderForeColor
             ' The header background returns to the default (Color.Empty) when cfgFCOLOR is 0, and
             ' to the yellow skin's header colour otherwise.
             If cfgFCOLOR = 0 Then
-                fpS.RowHeader.Cells(L1(wmg), 0).BackColor = Color.Empty
+                fpS.RowHeader.Cells(L1(m강조줄), 0).BackColor = Color.Empty
                 fpS.ColumnHeader.Cells(0, 0, 1, f2.pos("순번", True, True)).BackColor = Color.Empty
             Else
-                fpS.RowHeader.Cells(L1(wmg), 0).BackColor = util_Farpoint.YellowSkin.HeaderBackColor
+                fpS.RowHeader.Cells(L1(m강조줄), 0).BackColor = util_Farpoint.YellowSkin.HeaderBackColor
                 fpS.ColumnHeader.Cells(0, 0, 1, f2.pos("순번", True, True)).BackColor = util_Farpoint.YellowSkin.HeaderBackColor
             End If
         Else '--> 지정된 포커스셀 : 행,열변경
@@ -162,8 +162,8 @@ Partial Public Class ILMAIN
             fpS.RowHeader.Cells(L1(wRow2), 0).BackColor = Color.GreenYellow
             fpS.ColumnHeader.Cells(wCol2, wCol).BackColor = Color.GreenYellow
 
-            ' Remembered so that the next wnn(True) call clears this same entry.
-            wmg = wRow2
+            ' Remembered so that the next F현재줄표시(True) call clears this same entry.
+            m강조줄 = wRow2
             ' Only columns after 비고 open the editor; the active cell at 비고 or any earlier column
             ' leaves edit mode off.
             If wCol > f.pos("비고", True, True) Then
@@ -174,10 +174,10 @@ Partial Public Class ILMAIN
                     '-=결재계정 7,8은 경비지출입력..막음=-
                 Else
                     fp.EditMode = True
-                    wmn = CType((fp.EditingControl), CellType.GeneralEditor)
+                    m메모편집 = CType((fp.EditingControl), CellType.GeneralEditor)
                     ' Selecting the existing text means typing replaces the cell value instead of
                     ' appending to it.
-                    If (Not (wmn) Is Nothing) Then wmn.SelectAll()
+                    If (Not (m메모편집) Is Nothing) Then m메모편집.SelectAll()
                 End If
             Else
                 fp.EditMode = False

@@ -3,43 +3,43 @@ Imports FarPoint.Win.Spread
 Partial Public Class ILMAIN
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Set to True by wns and wnt whenever a row's contents or category change; neither handler
+    ''' Set to True by fp_EditChange and fp_ComboSelChange whenever a row's contents or category change; neither handler
     ''' here resets it.
     ''' </summary>
-    Private wlk As Boolean
+    Private m변경됨 As Boolean
     ''' <summary>
-    ''' Holds the cell text read back at the end of wnt, after the row was either reloaded or
+    ''' Holds the cell text read back at the end of fp_ComboSelChange, after the row was either reloaded or
     ''' restored.
     ''' </summary>
     Private wms As String
     ''' <summary>
-    ''' The category number last applied by wnt, taken after any remapping to 3.
+    ''' The category number last applied by fp_ComboSelChange, taken after any remapping to 3.
     ''' </summary>
     Private wmt As Integer
 
     ''' <summary>
-    ''' Runs on each change in a grid editor. woe maps the active grid row to a record index. Even
+    ''' Runs on each change in a grid editor. F줄번호 maps the active grid row to a record index. Even
     ''' grid rows (mChk1 True) are addressed through f and L1, and odd rows through f2 and L2, the
     ''' same split that wnu uses.
     ''' </summary>
-    Private Sub wns(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.EditChange
+    Private Sub fp_EditChange(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.EditChange
 		If VBECryptedString.StringTable.Check(9860) Then Exit Sub
         Dim mC2, mfk, mG As Integer, mChk1 As Boolean
         Dim mV2 As String
         Dim mI As Integer
         ' Any exception is swallowed, so a failed lookup leaves the edit exactly as typed.
         Try
-            mfk = woe(fpS.ActiveRowIndex)
+            mfk = F줄번호(fpS.ActiveRowIndex)
             mC2 = fpS.ActiveColumnIndex
             ' A positive value here marks the record as already holding data, so any edit stamps a
-            ' fixed text into the row and sets wlk.
+            ' fixed text into the row and sets m변경됨.
             mG = fpS.Cells.Item(L1(mfk), f.pos(VBECryptedString.StringTable.Decrypt(1854396), True, True)).Value
             mI = fpS.ActiveRowIndex
             mChk1 = BooIF(drMOD(mI, 2) = 0, True, False)
             '// has data
             If mG > 0 Then
                 fpS.Cells.Item(L1(mfk), f.pos(VBECryptedString.StringTable.Decrypt(1854408), True, True)).Text = VBECryptedString.StringTable.Decrypt(1854420)
-                Me.wlk = True
+                Me.m변경됨 = True
             End If
             ' Even rows need nothing more; the text test below applies only to the four listed
             ' columns of an odd row.
@@ -70,14 +70,14 @@ Partial Public Class ILMAIN
 	''' Runs when a category combo selection changes. The row's previous text (mO1) and value (mV)
 	''' are captured first, so every rejection path can write them back.
 	''' </summary>
-	Private Sub wnt(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ComboSelChange
+	Private Sub fp_ComboSelChange(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ComboSelChange
 		If Not VBECryptedString.StringTable.Check(9864) Then Exit Sub
 		Dim mR2, mV As Integer
 		Dim mC2 As Decimal
 		Dim mSu, m계정 As Integer, mO1 As String
 		Dim mOSu As Decimal
 		mR2 = fpS.ActiveRowIndex '스프레드 활성 Row
-		mR2 = woe(mR2)
+		mR2 = F줄번호(mR2)
 		mO1 = fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1854514), True, True)).Text
 		mV = fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1854522), True, True)).Value
 
@@ -207,8 +207,8 @@ Partial Public Class ILMAIN
 		Else
 			' Otherwise the row is marked as changed and stamped with a fixed text and the new
 			' category. It is then reloaded through wno for the single record mR2 and redrawn by
-			' wpp.
-			Me.wlk = True
+			' F행계산.
+			Me.m변경됨 = True
 			fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1856082), True, True)).Text = VBECryptedString.StringTable.Decrypt(1856094)
 			fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1856114), True, True)).Value = mSu
 
@@ -221,21 +221,21 @@ Partial Public Class ILMAIN
 				cn.Close()
 			End Try
 
-			wpp(mR2, True)
+			F행계산(mR2, True)
 		End If
-		' Every path that reaches this point records wms and wmt and runs woi on mR2, including
+		' Every path that reaches this point records wms and wmt and runs F줄이동 on mR2, including
 		' the path that restored the old values.
 		Me.wms = fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1856126), True, True)).Text
 
 		wmt = mSu
-		woi(mR2)
+		F줄이동(mR2)
 	End Sub
 
 	''' <summary>
 	''' Dispatches follow-up work for record a after leaving column b. When c is True, the f layout
 	''' and the L1 row are used; when False, the f2 layout and the L2 row. A listed column calls its
 	''' worker only when the checked cell is unlocked, and any other column redraws the row with
-	''' wpp. d is passed through, and both callers here pass False.
+	''' F행계산. d is passed through, and both callers here pass False.
 	''' </summary>
 	Private Sub wnu(ByVal a As Integer, ByVal b As Integer, ByVal c As Boolean, _
 		Optional ByVal d As Boolean = True)
@@ -245,7 +245,7 @@ Partial Public Class ILMAIN
 				Case f.pos(VBECryptedString.StringTable.Decrypt(1856134), True, True)
 					If Not fpS.Cells.Item(L1(a), f.pos(VBECryptedString.StringTable.Decrypt(1856142), True, True)).Locked Then wqf(d, False)
 				Case Else
-					wpp(a, True)
+					F행계산(a, True)
 			End Select
 		Else
 			Select Case b
@@ -258,33 +258,33 @@ Partial Public Class ILMAIN
 				Case f2.pos(VBECryptedString.StringTable.Decrypt(1856198), True, True)
 					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856208), True, True)).Locked Then wqe(d)
 				Case Else
-					wpp(a, True)
+					F행계산(a, True)
 			End Select
 		End If
 	End Sub
 
 	''' <summary>
-	''' b.Column is the column being left. A negative record index from woe skips everything, and
-	''' wnn(True) and wnn(False) bracket the dispatch.
+	''' b.Column is the column being left. A negative record index from F줄번호 skips everything, and
+	''' F현재줄표시(True) and F현재줄표시(False) bracket the dispatch.
 	''' </summary>
-	Private Sub wnv(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.LeaveCellEventArgs) Handles fp.LeaveCell
+	Private Sub fp_LeaveCell(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.LeaveCellEventArgs) Handles fp.LeaveCell
 		Dim mR2 As Integer, mChk1 As Boolean
-		mR2 = woe(fpS.ActiveRowIndex)
+		mR2 = F줄번호(fpS.ActiveRowIndex)
 		If mR2 < 0 Then Exit Sub
 		mChk1 = BooIF(drMOD(fpS.ActiveRowIndex, 2) = 0, True, False)
-		wnn(True)
+		F현재줄표시(True)
 		wnu(mR2, b.Column, mChk1, False)
-		wnn(False)
+		F현재줄표시(False)
 	End Sub
 
 	''' <summary>
 	''' When the grid itself loses focus, the active cell gets the same dispatch as LeaveCell, but
-	''' without the wnn bracket.
+	''' without the F현재줄표시 bracket.
 	''' </summary>
-	Private Sub wnw(ByVal a As System.Object, ByVal b As System.EventArgs) Handles fp.Leave
+	Private Sub fp_Leave(ByVal a As System.Object, ByVal b As System.EventArgs) Handles fp.Leave
 		If VBECryptedString.StringTable.Check(9872) Then Exit Sub
 		Dim mR2, mV, mC2 As Integer, mChk1 As Boolean
-		mR2 = woe(fpS.ActiveRowIndex)
+		mR2 = F줄번호(fpS.ActiveRowIndex)
 		If mR2 < 0 Then Exit Sub
 		mC2 = fpS.ActiveColumnIndex  'col
 		mV = fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1856218), True, True)).Value
@@ -296,15 +296,15 @@ Partial Public Class ILMAIN
 	''' Clicks only control edit mode. Nothing happens while bt저장 is disabled, and a click on a row
 	''' header or on the one listed column switches edit mode off.
 	''' </summary>
-	Private Sub wnx(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.CellClickEventArgs) Handles fp.CellClick
+	Private Sub fp_CellClick(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.CellClickEventArgs) Handles fp.CellClick
 		If VBECryptedString.StringTable.Check(9876) Then Exit Sub
 		Dim mR2, mC2, m계정, m구분 As Integer, mChk1 As Boolean
 		mC2 = fpS.ActiveColumnIndex  'col
 		mR2 = fpS.ActiveRowIndex
 		mChk1 = BooIF(drMOD(mR2, 2) = 0, True, False)
-		m계정 = woe(mR2)
+		m계정 = F줄번호(mR2)
 		m구분 = fpS.Cells.Item(L1(m계정), f.pos(VBECryptedString.StringTable.Decrypt(1856230), True, True)).Value
-		wnn(True)
+		F현재줄표시(True)
 		With fp
 			If Not Me.bt저장.Enabled Then Exit Sub
 			If b.RowHeader Then
@@ -317,20 +317,20 @@ Partial Public Class ILMAIN
 				Exit Sub
 			End If
 		End With
-		wnn(False)
+		F현재줄표시(False)
 	End Sub
 
 	''' <summary>
 	''' Row values are read from the record of the active row, while the even/odd test uses b.Row,
 	''' the cell being entered.
 	''' </summary>
-	Private Sub wny(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
+	Private Sub fp_EnterCell(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
 		If VBECryptedString.StringTable.Check(9880) Then Exit Sub
 		Dim mYk, m적요, m계정, mC2, m구분, mCh5, m적용 As Integer, mChk1 As Boolean
-		wnn(True)
+		F현재줄표시(True)
 		With fpS
 			If Not Me.bt저장.Enabled Then Exit Sub
-			mYk = woe(fpS.ActiveRowIndex) '선택된 행
+			mYk = F줄번호(fpS.ActiveRowIndex) '선택된 행
 			mC2 = fpS.ActiveColumnIndex 'col
 			mChk1 = BooIF(drMOD(b.Row, 2) = 0, True, False)
 			'-------------------------------------------------------
@@ -342,13 +342,13 @@ Partial Public Class ILMAIN
 			' Past the listed column, accounts 5 to 10, 12, 29 and 30 get no further handling on
 			' entry.
 			If mC2 > f.pos(VBECryptedString.StringTable.Decrypt(1856314), True, True) And ASCAN({5, 6, 7, 8, 9, 10, 12, 29, 30}, m계정) > -1 Then
-				wnn(False)
+				F현재줄표시(False)
 				Exit Sub
 			End If
-			' When mCh5 and m적요 are both zero, woi runs on the record and the rest is skipped.
+			' When mCh5 and m적요 are both zero, F줄이동 runs on the record and the rest is skipped.
 			If mC2 > f.pos(VBECryptedString.StringTable.Decrypt(1856322), True, True) And mCh5 = 0 And m적요 = 0 Then
-				woi(mYk)
-				wnn(False)
+				F줄이동(mYk)
+				F현재줄표시(False)
 				Exit Sub
 			End If
 			'//부가세
@@ -366,6 +366,6 @@ Partial Public Class ILMAIN
 				End If
 			End If
 		End With
-		wnn(False)
+		F현재줄표시(False)
 	End Sub
 End Class

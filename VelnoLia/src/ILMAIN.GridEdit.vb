@@ -11,9 +11,9 @@ Partial Public Class ILMAIN
     Dim wly As Boolean  '검사명
     Dim wlz As Boolean  '수납만
     Dim wma As Boolean
-    Dim wml As Integer  '거래처키강제
+    Dim m거래처키강제 As Integer  '거래처키강제
 
-    Private Sub wnz(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyUp
+    Private Sub fp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fp.KeyUp
         Dim nKind As Integer
         Dim bFirstLine As Boolean
         Dim nRow, nCol As Integer
@@ -23,23 +23,23 @@ Partial Public Class ILMAIN
         If e.KeyCode <> Keys.Return And bArrow = False Then Exit Sub
         nRow = fpS.ActiveRowIndex
         bFirstLine = util.BooIF(util.drMOD(nRow, 2) = 0, True, False)
-        nLine = woe(nRow)
+        nLine = F줄번호(nRow)
         nCol = fpS.ActiveColumnIndex
         nKind = fpS.Cells(ILUTIL.L1(nLine), Me.f.pos(&H1C5FD0, True, True)).Value
-        wnn(True)
+        F현재줄표시(True)
         If e.KeyCode = Keys.Escape Then  '처방검색표올리기.
             fp.EditMode = False
             Exit Sub
         End If
         If Me.bt저장.Enabled = False Then Exit Sub
-        wlk = True
+        m변경됨 = True
         '처방행
         If bFirstLine = True Then
             If nCol = Me.f.pos(&H1C5FE0, True, True) And fpS.Cells(ILUTIL.L1(nLine), Me.f.pos(&H1C5FE8, True, True)).Locked = False Then  '처방코드.
                 wqf(True, True)
             ElseIf nCol = Me.f.pos(&H1C5FF0, True, True) And fpS.Cells(ILUTIL.L1(nLine), Me.f.pos(&H1C5FF6, True, True)).Locked = False Then  'cd_수가.
                 wly = False
-                wps()  '수가검색.
+                F거래처선택()  '수가검색.
             ElseIf nCol = Me.f.pos(&H1C6000, True, True) And fpS.Cells(ILUTIL.L1(nLine), Me.f.pos(&H1C6008, True, True)).Locked = False Then  '처방명칭.
                 If nKind = 7 Or nKind = 8 Then  '주사코드가 7번이면 약품이므로 약품검색으로 간다.
                     If fpS.Cells(ILUTIL.L1(nLine), Me.f.pos(&H1C5FD0, True, True)).Locked = False Then  '약품이면서 약품코드 수정가능이면.
@@ -69,7 +69,7 @@ Partial Public Class ILMAIN
                     fp.EditMode = True
                 Else
                     If fpS.Cells(ILUTIL.L2(nLine), Me.f2.pos(&H1C6078, True, True)).Locked = True Then  '용량.
-                        wlw = False : wpq() '용량
+                        wlw = False : F품목선택() '용량
                         '검색표 올리기
                         fp.EditMode = True
                     Else
@@ -86,7 +86,7 @@ Partial Public Class ILMAIN
                     wma = False : wpx()
                     fp.EditMode = True
                 Else
-                    wlw = False : wpq() '용량
+                    wlw = False : F품목선택() '용량
                     '검색표 올리기
                     fp.EditMode = True
                 End If
@@ -100,19 +100,19 @@ Partial Public Class ILMAIN
                 wqe(True)
             End If
         End If
-        wnn(False)
+        F현재줄표시(False)
     End Sub
 
-    Private Sub woa(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.Enter
-        wnn(False)
+    Private Sub fp_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.Enter
+        F현재줄표시(False)
     End Sub
 
-    Private Sub wob(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.EditModeOn
+    Private Sub fp_EditModeOn(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.EditModeOn
         Dim nCol, nLine As Integer, bFirstLine As Boolean
         Dim nRow As Integer
         nRow = fpS.ActiveRowIndex
         bFirstLine = util.BooIF(util.drMOD(nRow, 2) = 0, True, False)
-        nLine = woe(nRow)
+        nLine = F줄번호(nRow)
         nCol = fpS.ActiveColumnIndex
         If bFirstLine Then
             Select Case nCol
@@ -142,10 +142,10 @@ Partial Public Class ILMAIN
 
     End Sub
 
-    Private Function woc(ByVal conn As OleDbConnection) As Boolean
-        If wlk = False Then Return True
+    Private Function F저장(ByVal conn As OleDbConnection) As Boolean
+        If m변경됨 = False Then Return True
         Dim nLine As Integer, decPay, decNonPay As Decimal
-        For nLine = 0 To wof() - 1
+        For nLine = 0 To F줄수() - 1
             Dim z As String = "@"
             Dim nKind As Integer = fpS.Cells(ILUTIL.L1(nLine), Me.f.pos(&H1C69B4, True, True)).Value
             Dim tot As Decimal = fpS.Cells(ILUTIL.L1(nLine), Me.f.pos(&H1C69C8, True, True)).Value
@@ -159,27 +159,27 @@ Partial Public Class ILMAIN
             Return False
         End If
 
-        With wmh
-            .mUpdate = wlk : .mDate = Me.mDate : .InWork = Me.InWork : .InWork전체입력 = Me.InWork
-            wlk = Not .SaveData(False, False)
+        With m전표시트
+            .mUpdate = m변경됨 : .mDate = Me.mDate : .InWork = Me.InWork : .InWork전체입력 = Me.InWork
+            m변경됨 = Not .SaveData(False, False)
         End With
 
         If MainUt.WOLGEMAGAM(conn, mDate, True) = False Then Return False
-        Return Not wlk
+        Return Not m변경됨
     End Function
 
-    Private Function wod() As Integer
+    Private Function F마지막입력줄() As Integer
         Dim nLine As Integer
-        For nLine = wof() - 1 To 0 Step -1
-            If wqk(nLine) Then
-                If nLine = wof() - 1 Then wnm(Me.wml, True)
+        For nLine = F줄수() - 1 To 0 Step -1
+            If F입력줄여부(nLine) Then
+                If nLine = F줄수() - 1 Then F줄추가(Me.m거래처키강제, True)
                 Return nLine
             End If
         Next
         Return 0
     End Function
 
-    Private Function woe(ByVal nRow As Integer) As Integer
+    Private Function F줄번호(ByVal nRow As Integer) As Integer
         Dim nLine As Integer = 0
         If util.drMOD(nRow, 2) = 0 Then
             nLine = nRow / 2
@@ -189,21 +189,21 @@ Partial Public Class ILMAIN
         Return nLine
     End Function
 
-    Private Function wof() As Integer
+    Private Function F줄수() As Integer
         Dim mlRowCount As Integer
         mlRowCount = fpS.RowCount / 2
         Return mlRowCount
     End Function
 
-    Private Function wog() As Integer
+    Private Function F빈줄() As Integer
         Dim mlRowCount As Integer, TF As Boolean
         TF = False
-        mlRowCount = wof()
-        For nLine As Integer = 0 To wof() - 1
+        mlRowCount = F줄수()
+        For nLine As Integer = 0 To F줄수() - 1
             '맨밑 빈줄.
-            If wqk(nLine) = False Then mlRowCount = nLine : Exit For  '2007.11.16
+            If F입력줄여부(nLine) = False Then mlRowCount = nLine : Exit For  '2007.11.16
         Next
-        If mlRowCount >= wof() - 2 Then wnm(Me.wml, True)
+        If mlRowCount >= F줄수() - 2 Then F줄추가(Me.m거래처키강제, True)
         '빈줄이 없으면 입력하려는데도 못들어간다.
 
         Return mlRowCount
@@ -211,18 +211,18 @@ Partial Public Class ILMAIN
 
     '보험체크 하면 1번만 들어오고, 비급여체크하면 2번 들어온다.
 
-    Private Sub woh(Optional ByVal blBack As Boolean = False, Optional ByVal blNoMove As Boolean = False)
+    Private Sub F다음줄이동(Optional ByVal blBack As Boolean = False, Optional ByVal blNoMove As Boolean = False)
         Dim nLine As Integer
         If blBack = True Then
-            nLine = woe(fpS.ActiveRowIndex)
+            nLine = F줄번호(fpS.ActiveRowIndex)
         Else
-            nLine = woe(fpS.ActiveRowIndex) + 1
+            nLine = F줄번호(fpS.ActiveRowIndex) + 1
         End If
-        If nLine >= wof() - 2 Then wnm(Me.wml, True)
+        If nLine >= F줄수() - 2 Then F줄추가(Me.m거래처키강제, True)
 
-        wnn(True)
-        If blNoMove = False Then woi(nLine)
-        wnn(False)
+        F현재줄표시(True)
+        If blNoMove = False Then F줄이동(nLine)
+        F현재줄표시(False)
 
         If blBack = False And blNoMove = False And wms <> "" Then
             Dim nCode, nIO As Integer, nQty, dblDan, dblAmt As Decimal
@@ -246,7 +246,7 @@ Partial Public Class ILMAIN
                     Conn.Close()
                 End Try
 
-                woi(nLine)
+                F줄이동(nLine)
             End If
         End If
 
@@ -254,12 +254,12 @@ Partial Public Class ILMAIN
 
     End Sub
 
-    Private Sub woi(ByVal CurRow As Integer)
-        If CurRow > wof() - 1 Then
-            CurRow = wog()
+    Private Sub F줄이동(ByVal CurRow As Integer)
+        If CurRow > F줄수() - 1 Then
+            CurRow = F빈줄()
         End If  '전체가 다 찼으면 빈줄이나  있는 줄로가라.
         Dim lY As Integer
-        wnn(True)  '포커스.
+        F현재줄표시(True)  '포커스.
         lY = fpS.Cells(ILUTIL.L1(CurRow), Me.f.pos(&H1C5FF0, True, True)).Value
         If mCustKey = "77777777" Or mCustKey = "88888888" Then  '일반약제
             Select Case lY
@@ -303,18 +303,18 @@ Partial Public Class ILMAIN
                     fpS.SetActiveCell(ILUTIL.L2(CurRow), Me.f2.pos(&H1C6558, True, True))
             End Select
         End If
-        wnn(False)
+        F현재줄표시(False)
         fp.EditMode = True
 
     End Sub
 
-    Private Sub woj(Optional ByVal blCD As Boolean = False)  '코드에서 오는가?
-        Dim nLine As Integer = wog()  '입력가능한 줄을 찾는다.
+    Private Sub F입력줄이동(Optional ByVal blCD As Boolean = False)  '코드에서 오는가?
+        Dim nLine As Integer = F빈줄()  '입력가능한 줄을 찾는다.
         If blCD Then
             fpS.SetActiveCell(ILUTIL.L2(nLine), Me.f.pos(&H1C6580, True, True))
             fp.EditMode = True
         Else
-            woi(nLine)  '포커스,검사명 주사코드 확인후
+            F줄이동(nLine)  '포커스,검사명 주사코드 확인후
         End If
     End Sub
 End Class

@@ -3,7 +3,7 @@ Partial Public Class ILMAIN
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Must already refer to a spread before wnr runs, because wnr adds a new sheet to it and wraps
+    ''' Must already refer to a spread before F그리드구성 runs, because F그리드구성 adds a new sheet to it and wraps
     ''' it in f2.
     ''' </summary>
     Private wld As New FarPoint.Win.Spread.FpSpread
@@ -13,7 +13,7 @@ Partial Public Class ILMAIN
     ''' call before any pos lookup against it. Headers are written next, then colours, and last the
     ''' column hiding, which reads the final ColumnCount.
     ''' </summary>
-    Private Sub wnr()
+    Private Sub F그리드구성()
         'ILMASTER 화면정의
         f = New fp유틸(fp)
         ' Each row is one field with three entries. The first entry is the name that f.pos later
@@ -92,12 +92,12 @@ Partial Public Class ILMAIN
             ' with a length of 10000000.
             TMP(i) = util.SUBS(Initial.KARR(i), 4, 10000000)
         Next
-        wmm.Items = TMP
+        m거래구분콤보.Items = TMP
         ' Typing one character jumps to the matching item. Editable False means the value must
         ' come from the list, and MaxDrop shows at most 10 items before scrolling.
-        wmm.AutoSearch = FarPoint.Win.AutoSearch.SingleCharacter
-        wmm.Editable = False
-        wmm.MaxDrop = 10
+        m거래구분콤보.AutoSearch = FarPoint.Win.AutoSearch.SingleCharacter
+        m거래구분콤보.Editable = False
+        m거래구분콤보.MaxDrop = 10
 
         ' Two header rows. Row 0 carries the master labels found through f, and row 1 carries the
         ' detail labels found through f2.

@@ -6,10 +6,10 @@ Partial Public Class ILMAIN
     ' Methods ILMAIN and its Ecount piece call that no piece held any more, written from their callers.
 
     ''' <summary>
-    ''' True when line nLine of the two-row grid holds an entry (its customer cell is set); wog takes
+    ''' True when line nLine of the two-row grid holds an entry (its customer cell is set); F빈줄 takes
     ''' the first line without one as the bottom blank line.
     ''' </summary>
-    Private Function wqk(ByVal nLine As Integer) As Boolean
+    Private Function F입력줄여부(ByVal nLine As Integer) As Boolean
         Return util.drVAL(fpS.Cells(L1(nLine), f.pos("거래처그리드", True, True)).Text, True) <> 0
     End Function
 
@@ -52,9 +52,9 @@ Partial Public Class ILMAIN
     ''' ctm삭제_Click kept, last removed first, so each goes in at the same line; else the copy buffer's
     ''' texts, in their order.
     ''' </summary>
-    Private Sub wql(ByVal lines As ArrayList, ByVal values As ArrayList, ByVal mode As String, ByVal b As Boolean)
+    Private Sub F줄삽입(ByVal lines As ArrayList, ByVal values As ArrayList, ByVal mode As String, ByVal b As Boolean)
         If lines Is Nothing OrElse lines.Count = 0 Then Exit Sub
-        Dim n As Integer = woe(fpS.ActiveRowIndex) + IIf(mode = "Copy2", 1, 0)
+        Dim n As Integer = F줄번호(fpS.ActiveRowIndex) + IIf(mode = "Copy2", 1, 0)
         For j As Integer = 0 To lines.Count - 1
             Dim r As Integer = L1(n + IIf(b, 0, j))
             fpS.AddRows(r, 2)
@@ -69,9 +69,9 @@ Partial Public Class ILMAIN
         Finally
             cn.Close()
         End Try
-        wmh.SCR_SUM전체재계산() : wnl()
-        wlk = True
-        woi(n)
+        m전표시트.SCR_SUM전체재계산() : F합계표시()
+        m변경됨 = True
+        F줄이동(n)
     End Sub
 
     ''' <summary>
@@ -79,7 +79,7 @@ Partial Public Class ILMAIN
     ''' delete left it.
     ''' </summary>
     Private Sub m삭제취소종료처리(ByVal lines As ArrayList, ByVal values As ArrayList, ByVal mode As String, ByVal b As Boolean)
-        wql(lines, values, mode, b)
+        F줄삽입(lines, values, mode, b)
     End Sub
 
     ' Smallest bodies (nothing at the call sites says more): see the report.

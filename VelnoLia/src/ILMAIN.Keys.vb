@@ -14,7 +14,7 @@ Partial Public Class ILMAIN
     ''' button is enabled. Ctrl+S returns at once, so the same press never reaches the Select Case
     ''' below.
     ''' </summary>
-    Private Sub wry(a As Object, b As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub ILMAIN_KeyDown(a As Object, b As KeyEventArgs) Handles MyBase.KeyDown
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(10116) = False Then Exit Sub
         If b.Control = True Then
             If b.KeyCode = Keys.S Then
@@ -24,13 +24,13 @@ Partial Public Class ILMAIN
 
         Dim mR As Integer, mC As Integer
         Select Case b.KeyCode
-            ' F7 calls wol only while the recent-transactions button is enabled.
-            Case Keys.F7 : If bt최근거래.Enabled Then wol(a, b)
+            ' F7 calls bt최근거래_Click only while the recent-transactions button is enabled.
+            Case Keys.F7 : If bt최근거래.Enabled Then bt최근거래_Click(a, b)
             Case Keys.F9
                 ' The memo dialog opens only when the sheet has rows and the target cell on the
                 ' active row is unlocked. It also needs either the active column to be the named
                 ' column or another cell on that row to be nonzero.
-                mR = woe(fpS.ActiveRowIndex)
+                mR = F줄번호(fpS.ActiveRowIndex)
                 mC = fpS.ActiveColumnIndex
                 If fpS.RowCount > 0 AndAlso fpS.Cells(L1(mR), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1870018), True, True)).Locked = False Then
                     If mC = f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1870026), True, True) OrElse fpS.Cells(L1(mR), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1870034), True, True)).Value <> 0 Then
@@ -38,13 +38,13 @@ Partial Public Class ILMAIN
                         frm.MinimizeBox = False
                         frm.ShowDialog()
                         ' On OK the dialog's cReturn text goes into the row and a second cell gets
-                        ' a fixed text. wlk is set and wpp is called for the row. Cancel changes
+                        ' a fixed text. m변경됨 is set and F행계산 is called for the row. Cancel changes
                         ' nothing, and the dialog is disposed either way.
                         If frm.DialogResult = Windows.Forms.DialogResult.OK Then
-                            wlk = True
+                            m변경됨 = True
                             fpS.Cells(L1(mR), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1870044), True, True)).Text = frm.cReturn
                             fpS.Cells(L1(mR), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1870052), True, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1870064)
-                            wpp(mR, True)
+                            F행계산(mR, True)
                         End If
                         frm.Dispose()
                     End If
@@ -96,7 +96,7 @@ Partial Public Class ILMAIN
         Dim 끝 As Integer = -1
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(10120) = False Then Exit Sub
         '선택된 줄번호
-        For mR = 0 To wof() - 1
+        For mR = 0 To F줄수() - 1
             If fpS.IsSelected(L1(mR), 0) Then
                 If 시작 = -1 Then 시작 = mR
                 끝 = mR
@@ -108,9 +108,9 @@ Partial Public Class ILMAIN
             Exit Sub
         End If
         ' The voucher form gets the current entry context and shares this form's sheet, then shows
-        ' modally. wnn(False) runs only after it closes.
+        ' modally. F현재줄표시(False) runs only after it closes.
         frm = New JUNPO
-        frm.mSel = woe(fpS.ActiveRowIndex)
+        frm.mSel = F줄번호(fpS.ActiveRowIndex)
         frm.n시작 = 시작
         frm.n끝 = 끝
         frm.mDate = mDate
@@ -123,7 +123,7 @@ Partial Public Class ILMAIN
         frm.MinimizeBox = False
         frm.MaximizeBox = False
         frm.ShowDialog()
-        wnn(False)
+        F현재줄표시(False)
         frm.Dispose()
     End Sub
 
@@ -143,7 +143,7 @@ Partial Public Class ILMAIN
         frm.MinimizeBox = False
         frm.MaximizeBox = False
         frm.ShowDialog()
-        wnn(False)
+        F현재줄표시(False)
         frm.Dispose()
     End Sub
 End Class

@@ -5,34 +5,34 @@ Partial Public Class ILMAIN
 
     ''' <summary>
     ''' Runs when the form is closing: the window is set back to Normal first, and the close goes
-    ''' ahead only if won() returns True.
+    ''' ahead only if F종료저장확인() returns True.
     ''' </summary>
-    Private Sub wnd(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub ILMAIN_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         WindowState = FormWindowState.Normal
-        ' When won() reports False the close is cancelled, so the form stays open, and the cursor
+        ' When F종료저장확인() reports False the close is cancelled, so the form stays open, and the cursor
         ' is reset to the arrow.
-        If won() = False Then Cursor = Cursors.Arrow : e.Cancel = True
+        If F종료저장확인() = False Then Cursor = Cursors.Arrow : e.Cancel = True
     End Sub
 
-    Private Sub wne(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' wll stays False until setup ends, so wng exits at once and wni skips its re-switch block
+    Private Sub ILMAIN_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' m로드완료 stays False until setup ends, so F전표초기화 exits at once and cb입력구분_SelectedIndexChanged skips its re-switch block
         ' while the controls are being filled.
-        wll = False : Timer1.Enabled = True
-        wmy = CType(cfg숫자("DIPMAIN", "bls인쇄크기", ""), Integer)
-        wmy = IntIF(VIP유료(False), wmy, 0) '.인쇄크기,VIP아님-->0
+        m로드완료 = False : Timer1.Enabled = True
+        m인쇄크기 = CType(cfg숫자("DIPMAIN", "bls인쇄크기", ""), Integer)
+        m인쇄크기 = IntIF(VIP유료(False), m인쇄크기, 0) '.인쇄크기,VIP아님-->0
         ctm전표입력환경.Enabled = ChkPass("DIP전표입력환경", 9, "")
         If MAINWORK = "talnerix" Then cfgFJUNINP5 = 1
 
-        ' wnf applies the saved bounds and column widths before the sheet helper and calendar are
+        ' F화면배치적용 applies the saved bounds and column widths before the sheet helper and calendar are
         ' built on fpS.
-        wnr() : wnf()
+        F그리드구성() : F화면배치적용()
 
-        ' wmh holds the shared sheet state: wng later calls its init전표 and initSum, and wnj calls
+        ' m전표시트 holds the shared sheet state: F전표초기화 later calls its init전표 and initSum, and F전표입력사용 calls
         ' F마스타보호, all on the f and fpS references set here.
-        wmh = New TIOSHEET : wmh.is전체입력 = True
-        wmh.f = f : wmh.fpS = fpS : wmh.OilUtil = New Cilutil(wmh)
+        m전표시트 = New TIOSHEET : m전표시트.is전체입력 = True
+        m전표시트.f = f : m전표시트.fpS = fpS : m전표시트.OilUtil = New Cilutil(m전표시트)
 
-        wmx = New C달력(Fp달력, Fps달력, bt오늘, x가상시계, 20, Color.WhiteSmoke)
+        m달력그리드 = New C달력(Fp달력, Fps달력, bt오늘, x가상시계, 20, Color.WhiteSmoke)
 
         bt오늘.Text = Format(x가상시계, "MM월dd/") + "일-" + YOIL(x가상시계, False)
         dt날짜.Format = DateTimePickerFormat.Custom : dt날짜.CustomFormat = "yyyy/MM/dd"
@@ -40,18 +40,18 @@ Partial Public Class ILMAIN
         dt날짜.MinDate = CTOD(drSTR(svSTARTYEAR, 4) + "/01/01")
         dt날짜.Value = x가상시계
 
-        ' Each list position maps to a Case in wni through SelectedIndex + 1, so the single-entry
+        ' Each list position maps to a Case in cb입력구분_SelectedIndexChanged through SelectedIndex + 1, so the single-entry
         ' talnerix list can only ever reach Case 1.
-        wmb = If(MAINWORK = "talnerix", New String() {"판매(단위실장)"}, New String() {"판매(코드사용)", "판매(단위사용)", "판매(묶음무게)", "판매(사과농장)"})
+        m작업구분목록 = If(MAINWORK = "talnerix", New String() {"판매(단위실장)"}, New String() {"판매(코드사용)", "판매(단위사용)", "판매(묶음무게)", "판매(사과농장)"})
         ctm단가처리법.Enabled = ChkPass("DIP단가처리법", 38, "")
         ' The find button is shown only outside talnerix and only when bls전표찾기 is 0, and UpDownNO
         ' follows its visibility.
         With bt찾기 : .Visible = (MAINWORK <> "talnerix") AndAlso BooIF(cfg숫자("DIPMAIN", "bls전표찾기", "") = 0, True, False) : End With
         With UpDownNO : .Visible = bt찾기.Visible : End With
 
-        ' wlu is cleared before the index is set, so the first SelectedIndexChanged only sets wlu
-        ' True in wni and loads nothing; initWork counts from 1.
-        wlu = False : With cb입력구분 : .DataSource = wmb : .SelectedIndex = initWork - 1 : End With
+        ' m작업구분선택됨 is cleared before the index is set, so the first SelectedIndexChanged only sets m작업구분선택됨
+        ' True in cb입력구분_SelectedIndexChanged and loads nothing; initWork counts from 1.
+        m작업구분선택됨 = False : With cb입력구분 : .DataSource = m작업구분목록 : .SelectedIndex = initWork - 1 : End With
         If MAINWORK = "talnerix" Then cb입력구분.SelectedIndex = 0 : ctm회계전표현라인.Enabled = False : ctm회계전표전체.Enabled = False
 
         With CType(Fp달력, Control)
@@ -61,36 +61,36 @@ Partial Public Class ILMAIN
             bt전월.Enabled = .Enabled : bt어제.Enabled = .Enabled : bt오늘.Enabled = .Enabled : bt내일.Enabled = .Enabled : bt다음달.Enabled = .Enabled
             dt날짜.ShowUpDown = .Enabled
         End With
-        wll = True
+        m로드완료 = True
 
-        wng(False) : KeyPreview = True : Cursor = Cursors.Arrow
+        F전표초기화(False) : KeyPreview = True : Cursor = Cursors.Arrow
     End Sub
 
     ''' <summary>
     ''' The layout string falls back to wle when blank. The SUBS slices at 1, 5, 9 and 14 feed
     ''' F폼조정_독립, and from position 19 every three characters give one column width; column 2, for
-    ''' example, reads SUBS(wlh, 7, 3), and a zero or blank width becomes 2.
+    ''' example, reads SUBS(m열너비, 7, 3), and a zero or blank width becomes 2.
     ''' </summary>
-    Private Sub wnf()
+    Private Sub F화면배치적용()
         wlg = cfgRead(wlf, wle, "") : If wlg.Trim = "" Then wlg = wle
         F폼조정_독립(Me, CType(drVAL(SUBS(wlg, 9, 5), True), Integer), CType(drVAL(SUBS(wlg, 14, 5), True), Integer), CType(drVAL(SUBS(wlg, 5, 4), True), Integer), CType(drVAL(SUBS(wlg, 1, 4), True), Integer), False)
-        wlh = SUBS(wlg, 19, 10000000)
-        With wlh
+        m열너비 = SUBS(wlg, 19, 10000000)
+        With m열너비
             For lng대M As Integer = 0 To fpS.Columns.Count - 1
-                Dim lng간격 As Integer : lng간격 = CType(drVAL(SUBS(wlh, lng대M * 3 + 1, 3), True), Integer)
+                Dim lng간격 As Integer : lng간격 = CType(drVAL(SUBS(m열너비, lng대M * 3 + 1, 3), True), Integer)
                 fpS.Columns(lng대M).Width = IIf(lng간격 = 0, 2, lng간격)
             Next lng대M
         End With
     End Sub
 
     ''' <summary>
-    ''' wmj is set here and cleared only by wnj with bl사용 True, so repeated calls are ignored until
-    ''' the entry is re-enabled; the call also does nothing before setup sets wll.
+    ''' m전표초기화됨 is set here and cleared only by F전표입력사용 with bl사용 True, so repeated calls are ignored until
+    ''' the entry is re-enabled; the call also does nothing before setup sets m로드완료.
     ''' </summary>
-    Private Sub wng(Optional ByVal bl거래처유지 As Boolean = False)
-        If wll = False Or wmj Then Exit Sub
-        wmj = True : wlk = False : wnn(True)
-        wmh.init전표() : wmh.al원본전표 = New ArrayList
+    Private Sub F전표초기화(Optional ByVal bl거래처유지 As Boolean = False)
+        If m로드완료 = False Or m전표초기화됨 Then Exit Sub
+        m전표초기화됨 = True : m변경됨 = False : F현재줄표시(True)
+        m전표시트.init전표() : m전표시트.al원본전표 = New ArrayList
 
         bt상호.Enabled = False : tb거래처.Visible = False : lb거래처.Visible = True
         ' Passing True keeps the customer name shown in tb거래처 and lb거래처.
@@ -106,40 +106,40 @@ Partial Public Class ILMAIN
         lb입금액.Text = CStr(0) : lb출금액.Text = CStr(0) : lb경비액.Text = CStr(0)
         lb전일액.Text = CStr(0) : lb금일액.Text = CStr(0) : lb발생액.Text = CStr(0)
 
-        ' wnj(Nothing, False) disables the entry commands and locks the sheet through wnk; no
+        ' F전표입력사용(Nothing, False) disables the entry commands and locks the sheet through F전체행잠금; no
         ' connection is needed for that path.
-        fpS.RowCount = 0 : wnm(wml, True) : wmh.initSum(False) : wnj(Nothing, False)
+        fpS.RowCount = 0 : F줄추가(m거래처키강제, True) : m전표시트.initSum(False) : F전표입력사용(Nothing, False)
     End Sub
 
-    Private Sub wnh(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb입력구분.GotFocus
+    Private Sub cb입력구분_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb입력구분.GotFocus
         wpl()
     End Sub
 
-    Private Sub wni(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb입력구분.SelectedIndexChanged
+    Private Sub cb입력구분_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb입력구분.SelectedIndexChanged
         Dim str거래처약칭 As String = ""
         Dim lng거래처키 As Integer, lng전표번호 As Integer
         Dim conn As New OleDbConnection(ConnStr) : conn.Open()
         Try
 
-        ' wmk is True only while this handler restores the index itself, so that nested change
+        ' m값설정중 is True only while this handler restores the index itself, so that nested change
         ' skips the checks.
-        If wll And wmk = False Then '재전환
-            If wlk Then
-                ' If wnp fails for mDate, the user is warned that switching cancels saving and
-                ' deleting, and wlk is cleared.
-                If wnp(CTOD(mDate)) = False Then SIGN("전표입력 작업전환을 실행하면, 전체저장, 삭제등이 취소됩니다", 2, "", True, False, True) : wlk = False
+        If m로드완료 And m값설정중 = False Then '재전환
+            If m변경됨 Then
+                ' If F일자확인 fails for mDate, the user is warned that switching cancels saving and
+                ' deleting, and m변경됨 is cleared.
+                If F일자확인(CTOD(mDate)) = False Then SIGN("전표입력 작업전환을 실행하면, 전체저장, 삭제등이 취소됩니다", 2, "", True, False, True) : m변경됨 = False
             End If
-            Dim row As Integer = woe(fpS.ActiveRowIndex)
+            Dim row As Integer = F줄번호(fpS.ActiveRowIndex)
             lng전표번호 = CType(fpS.Cells(L1(row), f.pos("전표번호", True, True)).Value, Integer)
             lng거래처키 = CType(fpS.Cells(L1(row), f.pos("거래처키", True, True)).Value, Integer)
             str거래처약칭 = fpS.Cells(L1(row), f.pos("거래처/품명", True, True)).Text
-            If woc(conn) = False Then
+            If F저장(conn) = False Then
                 ' InWork still holds the previous mode here, because it is reassigned only further
-                ' down, so StrASCAN(wmi, InWork) finds the old index.
-                wmk = True : cb입력구분.SelectedIndex = StrASCAN(wmi, InWork) : wmk = False '전표내용 콘트롤이 클리어되기전에 콤보박스 인텍스를 복구시킨다
-                woh(True, True) : Exit Sub
+                ' down, so StrASCAN(m작업구분값, InWork) finds the old index.
+                m값설정중 = True : cb입력구분.SelectedIndex = StrASCAN(m작업구분값, InWork) : m값설정중 = False '전표내용 콘트롤이 클리어되기전에 콤보박스 인텍스를 복구시킨다
+                F다음줄이동(True, True) : Exit Sub
             End If
-            wng()
+            F전표초기화()
         End If
 
         Me.Text = "일반전표입력( " + cb입력구분.Text + " )"
@@ -157,35 +157,35 @@ Partial Public Class ILMAIN
                 ctm작업전환1.Text = "年月日" : ctm작업전환2.Text = "거래처(CTL+S)" : ctm작업전환3.Text = "거래처(CTL+A)"
         End Select
 
-        ' wlx is a one-shot flag: it is cleared, the data is loaded through wpo, and the entry is
+        ' m선택전표읽기 is a one-shot flag: it is cleared, the data is loaded through F전표읽기, and the entry is
         ' enabled before returning, which skips the carry-over below.
-        If wlx Then
-            wlx = False : bt상호.Enabled = False : lb거래처.Visible = True : tb거래처.Visible = False
-            wpo(conn, "") : wnj(conn, True) : Exit Sub
+        If m선택전표읽기 Then
+            m선택전표읽기 = False : bt상호.Enabled = False : lb거래처.Visible = True : tb거래처.Visible = False
+            F전표읽기(conn, "") : F전표입력사용(conn, True) : Exit Sub
         End If
 
-        ' wlu is False only on the first selection made during load.
-        If wlu Then
+        ' m작업구분선택됨 is False only on the first selection made during load.
+        If m작업구분선택됨 Then
             mCust = 0 : mCustName = "" : tb거래처.Visible = bt상호.Enabled : lb거래처.Visible = Not bt상호.Enabled
             If mCustKey = "NULL" Then
-                woz(sender, e)
+                bt불러오기_Click(sender, e)
             ElseIf mCustKey = "거래처" AndAlso lng거래처키 > 0 Then
                 mCust = lng거래처키 : mCustName = str거래처약칭
                 wlb = NullToNum(GuraeRead("paper", mCust, False, False))
                 wlc = NullToNum(GuraeRead("custspace", mCust, False, False))
                 tb거래처.Text = mCustName : lb거래처.Text = mCustName : bt상호.Enabled = False : tb거래처.Visible = False : lb거래처.Visible = True
-                woz(sender, e)
+                bt불러오기_Click(sender, e)
             ElseIf mCustKey = "元號" AndAlso lng전표번호 > 0 Then
-                UpDownNO.Value = CType(lng전표번호, Decimal) : mJunNo = lng전표번호 : woz(sender, e)
+                UpDownNO.Value = CType(lng전표번호, Decimal) : mJunNo = lng전표번호 : bt불러오기_Click(sender, e)
             ElseIf mCustKey = "元郞" AndAlso lng전표번호 > 0 Then
-                UpDownNO.Value = CType(lng전표번호, Decimal) : mJunNo = lng전표번호 : woz(sender, e)
+                UpDownNO.Value = CType(lng전표번호, Decimal) : mJunNo = lng전표번호 : bt불러오기_Click(sender, e)
             Else
                 ' Reached when the row gives no usable customer or voucher, for example a key of
                 ' 0.
-                wos(conn)
+                F신규전표(conn)
             End If
         Else
-            wlu = True
+            m작업구분선택됨 = True
         End If
         Finally
             conn.Close()
@@ -194,11 +194,11 @@ Partial Public Class ILMAIN
 
     ''' <summary>
     ''' Every command is gated by bl사용 and, for most, by ChkPass. The enabled path also protects
-    ''' master data, clears wmj and applies row locks, while the disabled path locks the sheet
-    ''' through wnk.
+    ''' master data, clears m전표초기화됨 and applies row locks, while the disabled path locks the sheet
+    ''' through F전체행잠금.
     ''' </summary>
-    Private Sub wnj(ByVal conn As OleDbConnection, ByVal bl사용 As Boolean)
-        wlm = bl사용 : wnl()
+    Private Sub F전표입력사용(ByVal conn As OleDbConnection, ByVal bl사용 As Boolean)
+        m전표입력사용중 = bl사용 : F합계표시()
         ctm거래처최근거래.Enabled = bl사용 And ChkPass("DIP거래처최근조회", 9, "")
         ctm품목최근거래.Enabled = bl사용 And ChkPass("DIP품목및거래처최근매출", 23, "")
         bt최근거래.Enabled = bl사용 And ctm거래처최근거래.Enabled
@@ -223,29 +223,29 @@ Partial Public Class ILMAIN
         ctm회계전표현라인.Enabled = bl사용 And Not (MAINWORK = "talnerix")
         ctm거래명세표.Enabled = False
         If bl사용 = True Then
-            ' Both statements depend on conn, so wmh gets mCust and runs F마스타보호 only when a
+            ' Both statements depend on conn, so m전표시트 gets mCust and runs F마스타보호 only when a
             ' connection is passed.
-            If Not conn Is Nothing Then wmh.mCust = mCust : wmh.F마스타보호(conn)
-            wmj = False
+            If Not conn Is Nothing Then m전표시트.mCust = mCust : m전표시트.F마스타보호(conn)
+            m전표초기화됨 = False
             ' Paste and file writing are enabled only when wmc holds items.
             If wmc.Count > 0 Then ctm화일쓰기.Enabled = True : ctm붙여넣기.Enabled = True
             ctm거래명세표.Enabled = ChkPass("DIP거래명세표", 65, "") And (mCustKey = "거래처" Or mCustKey = "元郞")
             wno(conn, -1, -1, False)
 
-            Dim row As Integer = wog() - 1
+            Dim row As Integer = F빈줄() - 1
             ' Without the price and discount-rate permission, every column is locked from row 0
-            ' through L2 of the last row; if wog() returns 5, row is 4.
+            ' through L2 of the last row; if F빈줄() returns 5, row is 4.
             If row >= 0 Then If Not ChkPass("DIP식품목단가및할인율변경", 26, "") Then fpS.Cells(0, 0, L2(row), fpS.ColumnCount - 1).Locked = True
-            woj(False)
+            F입력줄이동(False)
         Else
-            wnk()
+            F전체행잠금()
         End If
     End Sub
 
     ''' <summary>
     ''' Locks all rows from column 0 through f2's 부가세액 column; called when the entry is disabled.
     ''' </summary>
-    Private Sub wnk()
+    Private Sub F전체행잠금()
         fpS.Cells(0, 0, fpS.RowCount - 1, f2.pos("부가세액", True, True)).Locked = True
     End Sub
 

@@ -13,7 +13,7 @@ Partial Public Class ILMAIN
     ''' not allowed for the transaction type, then writes price, quantity, tax and name cells and
     ''' recalculates the row's locks.
     ''' </summary>
-    Private Sub wpq()
+    Private Sub F품목선택()
         ' Returns before the wait cursor is set, so this exit needs no cursor reset.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(9964) Then Exit Sub
 
@@ -25,7 +25,7 @@ Partial Public Class ILMAIN
 
         ' Every later read and write in this method goes through rows L1(k) and L2(k), both
         ' derived from the active row.
-        k = woe(fpS.ActiveRow.Index)
+        k = F줄번호(fpS.ActiveRow.Index)
         rm = fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863576), True, True)).Value
         wss = fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863588), True, True)).Value
         wrr = fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863600), True, True)).Value
@@ -42,7 +42,7 @@ Partial Public Class ILMAIN
         Dim ais As String = fpS.Cells(L2(k), f2.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863668), True, True)).Text.TrimEnd
         cfg(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863676), wsk)
 
-        wnn(True)
+        F현재줄표시(True)
         Dim rs() As String = ITEMEDIT(i, wsk, ais, False, wlw, False, False, 0, "")
 
         ' Set only after the editor has received the old value, so the editor sees it only the
@@ -52,7 +52,7 @@ Partial Public Class ILMAIN
         ' nothing was picked, and the row is left unchanged.
         i = rs(0)
         If i < 1 Then
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -66,7 +66,7 @@ Partial Public Class ILMAIN
         ' 3; the row is left as it was.
         If ((rm = 15) Or (rm = 16)) And ((ItemUT.ItemRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863718), i, False, False) = 0) Or (ItemUT.ItemRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863734), i, False, False) = 3)) Then
             MSGSTOP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863750), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863800))
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -106,7 +106,7 @@ Partial Public Class ILMAIN
         fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863968), True, True)).Value = IIf(wszero = 0, 1, wszero)
         fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1863976), True, True)).Value = wdg
 
-        wlk = True
+        m변경됨 = True
 
         ' Chooses between two fixed texts depending on whether the cell's value is above 0; zero
         ' or negative gives the second text.
@@ -117,11 +117,11 @@ Partial Public Class ILMAIN
         End If
 
         mPCon.Close()
-        ' wpr has to run after every cell write above, because it locks cells based on the values
+        ' F행잠금 has to run after every cell write above, because it locks cells based on the values
         ' just stored.
-        wpp(k, True)
-        wpr(k)
-        wok()
+        F행계산(k, True)
+        F행잠금(k)
+        F다음칸이동()
         Me.Cursor = Cursors.Arrow
 
     End Sub
@@ -130,7 +130,7 @@ Partial Public Class ILMAIN
     ''' Locks or unlocks one L2 cell of row li based on transaction code rd, the row's rssv flag,
     ''' rm2 and whether rw is in x특수목적_비품목코드.
     ''' </summary>
-    Private Sub wpr(ByVal li As Integer)
+    Private Sub F행잠금(ByVal li As Integer)
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(9968) Then Exit Sub
 
         Dim rm, rd, rt, rw As Integer
@@ -193,29 +193,29 @@ Partial Public Class ILMAIN
     ''' opens G_EDIT, checks the partner's o3 and o1 values against transaction type rm, sets the
     ''' dependent cells and locks, and writes the partner fields.
     ''' </summary>
-    Private Sub wps()
+    Private Sub F거래처선택()
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(9972) Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
 
         Dim rm, tt, tm As Integer
         Dim ol As String
-        Dim k As Integer = woe(fpS.ActiveRow.Index)
+        Dim k As Integer = F줄번호(fpS.ActiveRow.Index)
         rm = fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864206), True, True)).Value
         tt = fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864218), True, True)).Value
         tm = fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864230), True, True)).Value
         ol = fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864240), True, True)).Text
 
         Dim o1 As Integer, o3 As Integer
-        ' This branch clears the partner cells and recalculates through wpp and wno without
-        ' opening the editor. wpr is not called on this path.
+        ' This branch clears the partner cells and recalculates through F행계산 and wno without
+        ' opening the editor. F행잠금 is not called on this path.
         If ol = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864250) Then
             wly = True
             fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864256), True, True)).Text = ""
             fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864266), True, True)).Text = 0
             fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864278), True, True)).Text = 0
             fpS.Cells(L1(k), f.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864298), True, True)).Text = 0
-            wpp(k, True)
+            F행계산(k, True)
             Dim pCon As New OleDbConnection(ConnStr)
             pCon.Open()
             Try
@@ -229,13 +229,13 @@ Partial Public Class ILMAIN
 
         Dim rs() As String = G_EDIT(tt, ol, False, wly, False, False)
         wly = True
-        ' wnn(False) is called here after the editor closes, while wpq calls wnn(True) before
+        ' F현재줄표시(False) is called here after the editor closes, while F품목선택 calls F현재줄표시(True) before
         ' opening ITEMEDIT.
-        wnn(False)
+        F현재줄표시(False)
         tt = rs(0)
         ' A result below 1 means no partner was chosen, and the row is not changed.
         If tt < 1 Then
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -253,7 +253,7 @@ Partial Public Class ILMAIN
         ' therefore only see o3 >= 10 when isACC(rm) is True.
         If isACC(rm) = False And o3 >= 10 Then
             MSGSTOP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864340) + DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864400), tt, False, False) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864412) + MainUt.GURSTR(o3), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864420))
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -262,14 +262,14 @@ Partial Public Class ILMAIN
         ' = 12 goes on.
         If ((rm = 5 Or rm = 6 Or rm = 8) And o3 = 10) Then
             MSGSTOP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864432) + DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864498), tt, False, False) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864510) + MainUt.GURSTR(o3), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864518))
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
         ' Types 11 and 12 are refused only when both o3 and o1 equal 10.
         If ((rm = 11 Or rm = 12) And (o3 = 10 And o1 = 10)) Then
             MSGSTOP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864530) + DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864598), tt, False, False) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864610) + MainUt.GURSTR(o3), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864618))
-            woh(True, True)
+            F다음줄이동(True, True)
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -279,7 +279,7 @@ Partial Public Class ILMAIN
         If ASCAN({16, 17, 18, 19, 20, 22, 23, 26, 27, 28, 31}, rm) > -1 Then
             If ASCAN(OUTARR, tt) < 1 Then
                 MSGSTOP(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864630), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864668))
-                woh(True, True)
+                F다음줄이동(True, True)
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
@@ -320,11 +320,11 @@ Partial Public Class ILMAIN
         If cfgFJUNINP = 2 Then
             cfg(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1864906), rs(1))
         End If
-        wlk = True
-        ' Uses the same order as in wpq: wpp, then wpr on the values just written, then wok.
-        wpp(k, True)
-        wpr(k)
-        wok()
+        m변경됨 = True
+        ' Uses the same order as in F품목선택: F행계산, then F행잠금 on the values just written, then F다음칸이동.
+        F행계산(k, True)
+        F행잠금(k)
+        F다음칸이동()
 
         Me.Cursor = Cursors.Arrow
 

@@ -13,10 +13,10 @@ Partial Public Class ILMAIN
 
     ''' <summary>
     ''' conn must already be open. The method resets the sums and the grid, streams the query rows
-    ''' into the sheet line pairs, then sets wmo and wli and calls wnl. It returns True; when the
+    ''' into the sheet line pairs, then sets m매입전일액 and m미수전일액 and calls F합계표시. It returns True; when the
     ''' row query throws, the message is shown and End stops the application.
     ''' </summary>
-    Private Function wpo(ByVal conn As OleDbConnection, Optional ByVal arg As String = "") As Boolean
+    Private Function F전표읽기(ByVal conn As OleDbConnection, Optional ByVal arg As String = "") As Boolean
         ' The cursor goes back to Arrow only at the end of the normal path.
         Me.Cursor = Cursors.WaitCursor
 
@@ -99,16 +99,16 @@ Partial Public Class ILMAIN
         End Try
         ' The totals are reset and the whole sheet is cleared before any row is written. The final
         ' True of ClearRange clears data only, so cell colours stay.
-        wmh.initSum(False)
+        m전표시트.initSum(False)
         fpS.ClearRange(0, 0, fpS.RowCount, fpS.ColumnCount, True)
 
         Dim wx As Integer = 0
         ' Records are added in reader order, so index wx matches grid pair wx.
-        wmh.al원본전표 = New ArrayList
+        m전표시트.al원본전표 = New ArrayList
         While wmr.Read
             '상단 도말 2개는 승계이월 년이월
-            If wx >= wof() - 2 Then
-                wnm(wml, False)
+            If wx >= F줄수() - 2 Then
+                F줄추가(m거래처키강제, False)
             End If
 
             ' pos is called with True, True for every column. Text cells use NullToStr where a
@@ -157,7 +157,7 @@ Partial Public Class ILMAIN
             fpS.Cells(ILUTIL.L1(wx), f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861794), True, True)).Text = wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861806))      '약속어음
             fpS.Cells(ILUTIL.L1(wx), f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861818), True, True)).Text = wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861832))     '적요
             ' Numeric columns pass through NullToNum, so a database null arrives as a number
-            ' before wpp and the sums see it.
+            ' before F행계산 and the sums see it.
             fpS.Cells(ILUTIL.L1(wx), f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861846), True, True)).Text = util.NullToNum(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861858)))    '수량
             fpS.Cells(ILUTIL.L1(wx), f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861878), True, True)).Text = util.NullToNum(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861886)))    '기본단가
             fpS.Cells(ILUTIL.L1(wx), f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861898), True, True)).Text = util.NullToNum(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1861918)))   '녹즙수량
@@ -168,19 +168,19 @@ Partial Public Class ILMAIN
 
             ' Eighteen reader fields in a fixed order. Positions 6 and 17 go through NullToNum and
             ' position 18 through NullToStr; the rest are stored as read.
-            wmh.al원본전표.Add(New Object() {wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862060)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862078)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862096)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862108)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862124)), util.NullToNum(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862144))), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862164)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862172)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862186)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862198)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862206)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862216)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862226)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862236)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862252)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862268)), util.NullToNum(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862282))), util.NullToStr(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862296)))})
+            m전표시트.al원본전표.Add(New Object() {wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862060)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862078)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862096)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862108)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862124)), util.NullToNum(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862144))), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862164)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862172)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862186)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862198)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862206)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862216)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862226)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862236)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862252)), wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862268)), util.NullToNum(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862282))), util.NullToStr(wmr(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862296)))})
 
             ' Runs once both lines of record wx are filled and before SCR_SUM adds that record.
-            wpp(wx, False)  '화면작성
+            F행계산(wx, False)  '화면작성
 
             ' wx is advanced only after the record has been added to the sums.
-            wmh.SCR_SUM(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862310), wx)
+            m전표시트.SCR_SUM(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862310), wx)
             wx += 1
         End While
 
         ' After the streaming sums, one full recalculation runs over all loaded records, then the
         ' reader is closed.
-        wmh.SCR_SUM전체재계산()
+        m전표시트.SCR_SUM전체재계산()
         wmr.Close()
         '근거없는 결산잔고 부여....그래서 근거를 찾다가 그날 일마감을 한 도중에 6대9조정확인을 빠뜨렸어도 월계후에 결산금액을 변경하면
         '년이월 금액을 변경시키는 문제(전구거래처메뉴로 대체)
@@ -189,9 +189,9 @@ Partial Public Class ILMAIN
             wmq.CommandText = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862342) & util.YEAR4(mDate) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862420)
             ' ExecuteScalar returns Nothing when the query yields no row, so the result goes
             ' through NullToNum before being stored in the Decimal.
-            wmo = util.NullToNum(wmq.ExecuteScalar)
+            m매입전일액 = util.NullToNum(wmq.ExecuteScalar)
         Else
-            wmo = 0
+            m매입전일액 = 0
         End If
 
         '전구거래처는 전잔고 없음..직전잔고 READ 해준 것임..그래서 취소하고
@@ -199,16 +199,16 @@ Partial Public Class ILMAIN
             ' One key passes the day before the CTOD date built from mDate's year, with -1 as the
             ' entry argument. The other passes that date itself with mJunNo - 1.
             If mCustKey = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1862464) Then
-                wli = MainUt.CUSTJAN_DATE(conn, util.DTOC(util.CTOD(util.YEAR4(mDate)).AddDays(-1), False, 0), -1, mCust, 0D, 0D, False)
+                m미수전일액 = MainUt.CUSTJAN_DATE(conn, util.DTOC(util.CTOD(util.YEAR4(mDate)).AddDays(-1), False, 0), -1, mCust, 0D, 0D, False)
             Else
-                wli = MainUt.CUSTJAN_DATE(conn, util.DTOC(util.CTOD(util.YEAR4(mDate)), False, 0), mJunNo - 1, mCust, 0D, 0D, False)
+                m미수전일액 = MainUt.CUSTJAN_DATE(conn, util.DTOC(util.CTOD(util.YEAR4(mDate)), False, 0), mJunNo - 1, mCust, 0D, 0D, False)
             End If
         Else
-            wli = 0
+            m미수전일액 = 0
         End If
 
-        ' Called only after wmo and wli are both set for this load.
-        wnl() '가시화
+        ' Called only after m매입전일액 and m미수전일액 are both set for this load.
+        F합계표시() '가시화
 
         Me.Cursor = Cursors.Arrow
 

@@ -7,10 +7,10 @@ Partial Public Class ILMAIN
     ''' Combo cell type assigned to one cell of every row; its Items list is indexed by transaction
     ''' type minus one to get the type's display text.
     ''' </summary>
-    Dim wmm As New FarPoint.Win.Spread.CellType.ComboBoxCellType
+    Dim m거래구분콤보 As New FarPoint.Win.Spread.CellType.ComboBoxCellType
 
     ''' <summary>
-    ''' Rows b through c are prepared one at a time, with defaults of 0 and wof() - 1 when left at
+    ''' Rows b through c are prepared one at a time, with defaults of 0 and F줄수() - 1 when left at
     ''' -1, so a call with no range covers every row. The connection a is only used for the stock
     ''' and lot lookups. The mouse cursor shows a wait cursor until the loop ends.
     ''' </summary>
@@ -28,7 +28,7 @@ Partial Public Class ILMAIN
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         If b = -1 Then b = 0
-        If c = -1 Then c = wof() - 1
+        If c = -1 Then c = F줄수() - 1
 
         For i = b To c
 
@@ -75,7 +75,7 @@ Partial Public Class ILMAIN
             fpS.Cells(L1(i), f.pos("", True, True)).Locked = True
 ssss:
             fpS.Cells(L1(i), f.pos("", True, True)).Locked = False
-            fpS.Cells(L1(i), f.pos("", True, True)).CellType = wmm
+            fpS.Cells(L1(i), f.pos("", True, True)).CellType = m거래구분콤보
 
             Select Case tp
                 Case 7  '매출 
@@ -223,7 +223,7 @@ eee:
                     fpS.Cells(L2(i), f2.pos("", True, True)).Locked = False
                     fpS.Cells(L1(i), f.pos("", True, True)).Locked = False
             End Select
-            wpr(i)
+            F행잠금(i)
 
             ' Runs after the type-based locking, so cfgFJUNINP17 at 2 or more unlocks this cell
             ' whatever the type decided.
@@ -240,7 +240,7 @@ eee:
             ElseIf tp = 96 Then
                 fpS.Cells(L1(i), f.pos("", True, True)).Text = ""
             Else
-                fpS.Cells(L1(i), f.pos("", True, True)).Text = wmm.Items(tp - 1).ToString
+                fpS.Cells(L1(i), f.pos("", True, True)).Text = m거래구분콤보.Items(tp - 1).ToString
 
             End If
             fpS.Cells(L1(i), f.pos("", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right

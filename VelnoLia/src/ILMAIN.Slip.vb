@@ -4,10 +4,10 @@ Partial Public Class ILMAIN
   Inherits System.Windows.Forms.Form
 
   Private wlf As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("ILMAIN.wlf"), wlg As String 'fp 크기 설정 저장용
-  Private wll As Boolean
-  Private wlx As Boolean
-  Private wmj As Boolean
-  Private wmk As Boolean
+  Private m로드완료 As Boolean
+  Private m선택전표읽기 As Boolean
+  Private m전표초기화됨 As Boolean
+  Private m값설정중 As Boolean
 
   ''' <summary>
   ''' Moves the cursor to the next stop in a fixed list of 11 (row kind, column) entries. Kind 0 is
@@ -16,7 +16,7 @@ Partial Public Class ILMAIN
   ''' Values read from the L1 row before the move are written back into the L1 and L2 rows
   ''' afterwards.
   ''' </summary>
-  Private Sub wok()
+  Private Sub F다음칸이동()
     Dim eA(,) As Integer = New Integer(10, 1) {}
     ' Entries 0 and 1 are the same stop, and so are 8 and 10. Because the match loop keeps the
     ' last hit, 전표번호 resolves to index 1 and MO1 resolves to index 10, the final entry.
@@ -40,7 +40,7 @@ Partial Public Class ILMAIN
     ' An even active row gives kind 0 and an odd one gives kind 1. For example, active row 4 in
     ' the 현금 column matches no kind-0 entry, while active row 5 in the 현금 column matches entry 2.
     Dim xLR As Integer = IIf(drMOD(xROW, 2) = 0, 0, 1)
-    Dim xLR1 As Integer = woe(xROW)
+    Dim xLR1 As Integer = F줄번호(xROW)
     Dim xcolCODE As String = fpS.Cells(L1(xLR1), f.pos("거래처코드", True, True)).Text
     Dim xMIRYAK As Integer = fpS.Cells(L1(xLR1), f.pos("M/Y", True, True)).Value
     Dim xGOJUNG As Integer = fpS.Cells(L1(xLR1), f.pos("M/U", True, True)).Value
@@ -59,8 +59,8 @@ Partial Public Class ILMAIN
       If xLR = eA(xI, 0) And xCOL = eA(xI, 1) Then xx = xI
     Next xI
     ' When the current stop is the final entry, including MO1, there is nowhere further to go, so
-    ' control passes to woh(False, False).
-    If xx = xUBno Then woh(False, False) : Exit Sub
+    ' control passes to F다음줄이동(False, False).
+    If xx = xUBno Then F다음줄이동(False, False) : Exit Sub
     xEXIT = False
     For xI = xx + 1 To xUBno
       xQ3 = eA(xI, 0) : xQ4 = eA(xI, 1)
@@ -70,13 +70,13 @@ Partial Public Class ILMAIN
       ' characters of TIME(False, True).
       If xQ3 = 0 AndAlso xQ4 = f.pos("전표번호", True, True) AndAlso VIP유료(False) AndAlso (cfgFJUNINP12 = 3) Then
         fpS.Cells(L1(xLR1), f.pos("전표번호", True, True)).Text = drLEFT(TIME(False, True), 5)
-        wpp(xLR1, True)
+        F행계산(xLR1, True)
       End If
       If xLOCK = False Then xx = xI : xEXIT = True : Exit For
     Next xI
     ' Every remaining stop is locked, so the move ends the same way as leaving the last stop.
-    If xEXIT = False Then woh(False, False) : Exit Sub
-    wnn(True)
+    If xEXIT = False Then F다음줄이동(False, False) : Exit Sub
+    F현재줄표시(True)
     ' The VAT default applies only when the chosen stop's column equals the 이동 column position in
     ' f2. It is then written as text into the L2 row's 입고일자 column.
     If xQ4 = f2.pos("이동", True, True) Then
@@ -122,7 +122,7 @@ Partial Public Class ILMAIN
       End If
       fpS.SetActiveCell(L2(xLR1), xQ4)
     End If
-    wnn(False)
+    F현재줄표시(False)
     ' These restores use the values captured before the cursor moved. The customer code is
     ' restored only when M/U > 0 and the prices only when M/G > 0, while VAT and 이익금 are always
     ' rewritten.
@@ -137,35 +137,35 @@ Partial Public Class ILMAIN
   ''' <summary>
   ''' wpl runs before the recent-transactions menu pops up at offset (15, 15) from the button.
   ''' </summary>
-  Private Sub wol(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt최근거래.Click
+  Private Sub bt최근거래_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt최근거래.Click
     Call wpl()
     ct최근거래.Show(bt최근거래, New Point(15, 15))
   End Sub
 
-  Private Sub wom(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt종료.Click
+  Private Sub bt종료_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt종료.Click
     Call wpl()
     Me.Close()
   End Sub
 
   ''' <summary>
-  ''' Returns False when the user cancels or the save through woc fails; each such path closes the
+  ''' Returns False when the user cancels or the save through F저장 fails; each such path closes the
   ''' connection and restores the arrow cursor. Otherwise it stores the window layout and reprotects
-  ''' the slip through wot, passing IsLINK10_NEW = True.
+  ''' the slip through F전표보호확인, passing IsLINK10_NEW = True.
   ''' </summary>
-  Private Function won() As Boolean
+  Private Function F종료저장확인() As Boolean
     Dim xCN As OleDbConnection
     Dim xRt As MsgBoxResult
-    ' A closed-period failure only clears wlk, which also skips the save prompt below; this form
+    ' A closed-period failure only clears m변경됨, which also skips the save prompt below; this form
     ' does not abort.
-    If wlk Then
-      If wnp(CTOD(mDate)) = False Then
+    If m변경됨 Then
+      If F일자확인(CTOD(mDate)) = False Then
         SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)
-        wlk = False
+        m변경됨 = False
       End If
     End If
     xCN = New OleDbConnection(ConnStr) : xCN.Open()
-    If wlk Then
-      Dim xRows As Integer = woe(fpS.ActiveRowIndex)
+    If m변경됨 Then
+      Dim xRows As Integer = F줄번호(fpS.ActiveRowIndex)
       Dim xCols As Integer = fpS.ActiveColumnIndex
       Dim xLR As Boolean = BooIF(drMOD(fpS.ActiveRowIndex, 2) = 0, True, False)
       ' wnu is given the current row and column so the active cell's state is settled before the
@@ -174,27 +174,27 @@ Partial Public Class ILMAIN
       xRt = MsgBox("저장할것인가?", MsgBoxStyle.YesNoCancel, "") : Me.Cursor = Cursors.WaitCursor
       Select Case xRt
         Case MsgBoxResult.Yes
-          If woc(xCN) = False Then
-            xCN.Close() : woh(True, True) : Me.Cursor = Cursors.Arrow : Return False
+          If F저장(xCN) = False Then
+            xCN.Close() : F다음줄이동(True, True) : Me.Cursor = Cursors.Arrow : Return False
           End If
         ' Choosing No discards the edits and falls through to the layout and protection steps.
         Case MsgBoxResult.No
 
         Case Else
-          xCN.Close() : woh(True, True) : Me.Cursor = Cursors.Arrow : Return False
+          xCN.Close() : F다음줄이동(True, True) : Me.Cursor = Cursors.Arrow : Return False
       End Select
     End If
-    ' The layout is saved only when wll is set, the same value copied into wmh.isFormLoad.
-    wmh.isFormLoad = wll : woo()
-    wot(xCN, True) : xCN.Close() : Me.Cursor = Cursors.Arrow
+    ' The layout is saved only when m로드완료 is set, the same value copied into m전표시트.isFormLoad.
+    m전표시트.isFormLoad = m로드완료 : F화면크기저장()
+    F전표보호확인(xCN, True) : xCN.Close() : Me.Cursor = Cursors.Arrow
     Return True
   End Function
   '=================================================================
   '크기
-  Private Sub woo()
+  Private Sub F화면크기저장()
     ' Builds one string from height and width (length argument 4), top and left (5), and each
     ' column width (3). The config key wlf is written only when that string differs from wlg.
-    If wll = False Then Exit Sub
+    If m로드완료 = False Then Exit Sub
     Dim xCOL As Integer
     Dim xS As String = ""
     xS = xS & drSTR(Me.Height, 4)
@@ -208,22 +208,22 @@ Partial Public Class ILMAIN
     Call cfg(wlf, xS)
   End Sub
 
-  Private Sub wop(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt찾기.Click
+  Private Sub bt찾기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt찾기.Click
     Dim xCN As OleDbConnection
     ' Unlike the other handlers, a closed-period failure here stops the search entirely instead of
-    ' just clearing wlk.
-    If wlk Then
-      If wnp(CTOD(mDate)) = False Then
+    ' just clearing m변경됨.
+    If m변경됨 Then
+      If F일자확인(CTOD(mDate)) = False Then
         SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)
         Exit Sub
       End If
     End If
     Call wpl()
     xCN = New OleDbConnection(ConnStr) : xCN.Open()
-    ' Pending edits must pass woc and wnq before the search dialog opens. The dialog borrows the
+    ' Pending edits must pass F저장 and F날짜선택확인 before the search dialog opens. The dialog borrows the
     ' open connection, so the connection is closed only after it returns.
-    If woc(xCN) = False Then woh(True, True) : xCN.Close() : Exit Sub
-    If wnq(True) = False Then xCN.Close() : Exit Sub
+    If F저장(xCN) = False Then F다음줄이동(True, True) : xCN.Close() : Exit Sub
+    If F날짜선택확인(True) = False Then xCN.Close() : Exit Sub
     Dim FrmSELECT As New Tio전표찾기
     FrmSELECT.psql계정조건 = ""
     FrmSELECT.is전체입력에서호출 = True
@@ -233,14 +233,14 @@ Partial Public Class ILMAIN
     FrmSELECT.ShowDialog()
     ' An mJunNo of -1 means nothing was chosen, and a new slip is started on the same connection.
     If FrmSELECT.mJunNo = -1 Then
-      FrmSELECT.Dispose() : wos(xCN) : xCN.Close()
+      FrmSELECT.Dispose() : F신규전표(xCN) : xCN.Close()
     Else
-      ' wmk is not set here, so assigning UpDownNO.Value also raises the ValueChanged handler wow.
-      ' wni is called directly only when the mode is already 2.
-      xCN.Close() : wlx = True : UpDownNO.Value = FrmSELECT.mJunNo
+      ' m값설정중 is not set here, so assigning UpDownNO.Value also raises the ValueChanged handler UpDownNO_ValueChanged.
+      ' cb입력구분_SelectedIndexChanged is called directly only when the mode is already 2.
+      xCN.Close() : m선택전표읽기 = True : UpDownNO.Value = FrmSELECT.mJunNo
       mJunNo = FrmSELECT.mJunNo : FrmSELECT.Dispose()
       If cb입력구분.SelectedIndex = 2 Then
-        wni(sender, e)
+        cb입력구분_SelectedIndexChanged(sender, e)
       Else
         cb입력구분.SelectedIndex = 2
       End If
@@ -251,7 +251,7 @@ Partial Public Class ILMAIN
   ''' Switches the header to customer entry by showing the text box instead of the label and setting
   ''' wlo.
   ''' </summary>
-  Private Sub woq()
+  Private Sub F거래처입력전환()
     bt상호.Enabled = True
     tb거래처.Visible = True
     lb거래처.Visible = False
@@ -259,39 +259,39 @@ Partial Public Class ILMAIN
     wlo = True
   End Sub
 
-  Private Sub wor(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt신규.Click
+  Private Sub bt신규_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt신규.Click
     Dim xCN As OleDbConnection
     Call wpl()
     Me.Cursor = Cursors.WaitCursor
     xCN = New OleDbConnection(ConnStr) : xCN.Open()
-    wos(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow
+    F신규전표(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow
   End Sub
 
   ''' <summary>
   ''' Starts a new slip on a connection the caller owns and closes. Mode 1 switches to customer
   ''' entry before any number is issued.
   ''' </summary>
-  Private Sub wos(ByVal xCN As OleDbConnection)
+  Private Sub F신규전표(ByVal xCN As OleDbConnection)
     Cursor = Cursors.WaitCursor
-    If wlk Then
-      If wnp(CTOD(mDate)) = False Then
+    If m변경됨 Then
+      If F일자확인(CTOD(mDate)) = False Then
         SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)
-        wlk = False
+        m변경됨 = False
       End If
     End If
-    If woc(xCN) = False Then woh(True, True) : Exit Sub
-    wmj = False : wng(False)
-    If woy() = False Then Me.Cursor = Cursors.Arrow : Exit Sub
-    If cb입력구분.SelectedIndex = 1 Then woq() : Me.Cursor = Cursors.Arrow : Exit Sub
-    ' The issued number is capped at UpDownNO.Maximum. wmk is raised around the assignment so wow
+    If F저장(xCN) = False Then F다음줄이동(True, True) : Exit Sub
+    m전표초기화됨 = False : F전표초기화(False)
+    If F작업권한확인() = False Then Me.Cursor = Cursors.Arrow : Exit Sub
+    If cb입력구분.SelectedIndex = 1 Then F거래처입력전환() : Me.Cursor = Cursors.Arrow : Exit Sub
+    ' The issued number is capped at UpDownNO.Maximum. m값설정중 is raised around the assignment so UpDownNO_ValueChanged
     ' does not reload.
-    Dim xNO As Integer = wmh.F신규번호(xCN, mDate, "", "", True)
+    Dim xNO As Integer = m전표시트.F신규번호(xCN, mDate, "", "", True)
     If xNO > UpDownNO.Maximum Then xNO = UpDownNO.Maximum '전표번호가 메가하면...
     mJunNo = xNO
-    wmk = True
+    m값설정중 = True
     UpDownNO.Value = mJunNo
-    wmk = False
-    If wot(xCN) = False Then
+    m값설정중 = False
+    If F전표보호확인(xCN) = False Then
       Me.Cursor = Cursors.Arrow : Exit Sub
     End If
     ' A number clamped to Maximum is handled by wou(xCN, True) instead of the normal new-slip
@@ -301,35 +301,35 @@ Partial Public Class ILMAIN
       Me.Cursor = Cursors.Arrow : Exit Sub
     End If
     If cb입력구분.SelectedIndex = 3 AndAlso wpa(xCN) = False Then bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True : Me.Cursor = Cursors.Arrow : Exit Sub
-    wpo(xCN, "")
+    F전표읽기(xCN, "")
     ' Every new slip resets the stored 보금환율 setting to "0.0".
     cfg("보금환율", "0.0")
-    wnj(xCN, True)
+    F전표입력사용(xCN, True)
   End Sub
 
   ''' <summary>
   ''' Identifies this window by xCPU plus its handle, padded with ASPACE to 20. It then returns
   ''' whatever F전표보호 reports for the current date and slip number.
   ''' </summary>
-  Private Function wot(ByVal xCN As OleDbConnection, Optional ByVal IsLINK10_NEW As Boolean = False) As Boolean
-    wmh.ID폼 = ASPACE(xCPU & Me.Handle.ToString, 20)
-    wmh.mDate = mDate
-    wmh.mJunNo = mJunNo
-    If wmh.F전표보호(xCN, IsLINK10_NEW) = False Then Return False
+  Private Function F전표보호확인(ByVal xCN As OleDbConnection, Optional ByVal IsLINK10_NEW As Boolean = False) As Boolean
+    m전표시트.ID폼 = ASPACE(xCPU & Me.Handle.ToString, 20)
+    m전표시트.mDate = mDate
+    m전표시트.mJunNo = mJunNo
+    If m전표시트.F전표보호(xCN, IsLINK10_NEW) = False Then Return False
     Return True
   End Function
 
   Private Sub wou(ByVal xCN As OleDbConnection, ByVal FW As Boolean)
-    If woy() = False Then Exit Sub
+    If F작업권한확인() = False Then Exit Sub
     ' Because this uses And rather than AndAlso, wpa(xCN) is evaluated even when FW is False.
     If FW And wpa(xCN) Then
-      If wot(xCN) = False Then Exit Sub
-      wpo(xCN, "")
-      wnj(xCN, True)
+      If F전표보호확인(xCN) = False Then Exit Sub
+      F전표읽기(xCN, "")
+      F전표입력사용(xCN, True)
     Else
       If cb입력구분.SelectedIndex = 2 Then
         '전표번호입력인경우
-        wnj(xCN, True)
+        F전표입력사용(xCN, True)
       Else
         bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True
       End If
@@ -338,21 +338,21 @@ Partial Public Class ILMAIN
 
   ''' <summary>
   ''' When the save button is enabled, entering the number box first checks pending edits through
-  ''' woc and then calls wng(False). An open customer text box is always switched back to the label.
+  ''' F저장 and then calls F전표초기화(False). An open customer text box is always switched back to the label.
   ''' </summary>
-  Private Sub wov(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpDownNO.GotFocus
+  Private Sub UpDownNO_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpDownNO.GotFocus
     Dim xCN As OleDbConnection
     Call wpl()
     If bt저장.Enabled Then
-      If wlk Then
-        If wnp(CTOD(mDate)) = False Then
+      If m변경됨 Then
+        If F일자확인(CTOD(mDate)) = False Then
           SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)
-          wlk = False
+          m변경됨 = False
         End If
       End If
       xCN = New OleDbConnection(ConnStr) : xCN.Open()
-      If woc(xCN) = False Then woh(True, True) : xCN.Close() : Exit Sub
-      xCN.Close() : wmj = False : wng(False)
+      If F저장(xCN) = False Then F다음줄이동(True, True) : xCN.Close() : Exit Sub
+      xCN.Close() : m전표초기화됨 = False : F전표초기화(False)
       UpDownNO.Focus()
     End If
     If tb거래처.Visible Then
@@ -360,20 +360,20 @@ Partial Public Class ILMAIN
     End If
   End Sub
 
-  Private Sub wox(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UpDownNO.KeyUp
+  Private Sub UpDownNO_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UpDownNO.KeyUp
     Dim xCN As OleDbConnection
-    ' Acts only on the Enter key (key value 13). A failed woc only triggers woh(True, True), and
+    ' Acts only on the Enter key (key value 13). A failed F저장 only triggers F다음줄이동(True, True), and
     ' loading continues after it.
     If (UpDownNO.Value >= 1 Or UpDownNO.Value <= UpDownNO.Maximum) AndAlso e.KeyValue = 13 Then
-      If wlk Then
-        If wnp(CTOD(mDate)) = False Then
+      If m변경됨 Then
+        If F일자확인(CTOD(mDate)) = False Then
           SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)
-          wlk = False
+          m변경됨 = False
         End If
       End If
       xCN = New OleDbConnection(ConnStr) : xCN.Open()
-      If woc(xCN) = False Then woh(True, True)
-      If woy() = False Then
+      If F저장(xCN) = False Then F다음줄이동(True, True)
+      If F작업권한확인() = False Then
         xCN.Close() : Exit Sub
       End If
       If cb입력구분.SelectedIndex = 3 AndAlso wpa(xCN) = False Then
@@ -385,51 +385,51 @@ Partial Public Class ILMAIN
         wlo = True
         Exit Sub
       End If
-      If wot(xCN) = False Then
+      If F전표보호확인(xCN) = False Then
         xCN.Close() : Exit Sub
       End If
-      wpo(xCN, "")
-      wnj(xCN, True) : xCN.Close()
+      F전표읽기(xCN, "")
+      F전표입력사용(xCN, True) : xCN.Close()
     End If
   End Sub
 
-  Private Sub wow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpDownNO.ValueChanged
+  Private Sub UpDownNO_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpDownNO.ValueChanged
     Dim xCN As OleDbConnection
-    ' wmk is set whenever code changes the value itself, so programmatic changes skip the save
+    ' m값설정중 is set whenever code changes the value itself, so programmatic changes skip the save
     ' check.
-    If wmk Then Exit Sub
-    If wlk Then
-      If wnp(CTOD(mDate)) = False Then
+    If m값설정중 Then Exit Sub
+    If m변경됨 Then
+      If F일자확인(CTOD(mDate)) = False Then
         SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)
-        wlk = False
+        m변경됨 = False
       End If
     End If
     xCN = New OleDbConnection(ConnStr) : xCN.Open()
-    If woc(xCN) Then
+    If F저장(xCN) Then
       mJunNo = UpDownNO.Value
-      wng(False)
+      F전표초기화(False)
       UpDownNO.Focus()
     Else
-      ' If woc fails, the box is restored to mJunNo under wmk so this handler is not entered
+      ' If F저장 fails, the box is restored to mJunNo under m값설정중 so this handler is not entered
       ' again.
-      wmk = True : UpDownNO.Value = mJunNo : UpDownNO.Text = mJunNo : wmk = False
-      woh(True, True)
+      m값설정중 = True : UpDownNO.Value = mJunNo : UpDownNO.Text = mJunNo : m값설정중 = False
+      F다음줄이동(True, True)
     End If
     xCN.Close()
   End Sub
 
   ''' <summary>
   ''' Checks permission for the selected mode, with ChkPass taking the 1-based mode index. On
-  ''' refusal the combo box goes back to initWork - 1. It then requires wnq and the yearly table
+  ''' refusal the combo box goes back to initWork - 1. It then requires F날짜선택확인 and the yearly table
   ''' chosen by the leftmost two characters of mDate.
   ''' </summary>
-  Private Function woy() As Boolean
+  Private Function F작업권한확인() As Boolean
     If ChkPass("", cb입력구분.SelectedIndex + 1, "") = False Then
       SIGN("", 2, "", True, False, True)
       cb입력구분.SelectedIndex = initWork - 1
       Return False
     End If
-    If wnq(True) = False Then Return False
+    If F날짜선택확인(True) = False Then Return False
     If BeTable전체배열("" & drLEFT(mDate, 2)) = False Then
       MSGSTOP("" & mDate, "")
       Return False
@@ -437,19 +437,19 @@ Partial Public Class ILMAIN
     Return True
   End Function
 
-  Private Sub woz(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt불러오기.Click
+  Private Sub bt불러오기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt불러오기.Click
     Dim xCN As OleDbConnection
 
-    If wlk Then
-      If wnp(CTOD(mDate)) = False Then
+    If m변경됨 Then
+      If F일자확인(CTOD(mDate)) = False Then
         SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)
-        wlk = False
+        m변경됨 = False
       End If
     End If
     Cursor = Cursors.WaitCursor
     xCN = New OleDbConnection(ConnStr) : xCN.Open()
-    If woc(xCN) = False Then xCN.Close() : woh(True, True) : Me.Cursor = Cursors.Arrow : Exit Sub
-    If woy() = False Then
+    If F저장(xCN) = False Then xCN.Close() : F다음줄이동(True, True) : Me.Cursor = Cursors.Arrow : Exit Sub
+    If F작업권한확인() = False Then
       xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
     End If
     ' The slip date is taken from the picker only after the save and permission checks have
@@ -466,16 +466,16 @@ Partial Public Class ILMAIN
         If mCust = 0 Then xCN.Close() : bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True : Me.Cursor = Cursors.Arrow : Exit Sub
       Case 2
         '전표번호
-        If mJunNo = 0 Then wos(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
+        If mJunNo = 0 Then F신규전표(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
       Case 3
         '거래명세표
-        If wpa(xCN) = False Then wos(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
+        If wpa(xCN) = False Then F신규전표(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
     End Select
-    If wot(xCN) = False Then xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
-    wpo(xCN, "")
-    wnj(xCN, True)
+    If F전표보호확인(xCN) = False Then xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
+    F전표읽기(xCN, "")
+    F전표입력사용(xCN, True)
     xCN.Close()
-    ' wln is set only after a load completes through wpo and wnj.
+    ' wln is set only after a load completes through F전표읽기 and F전표입력사용.
     wln = True
     Me.Cursor = Cursors.Arrow
   End Sub

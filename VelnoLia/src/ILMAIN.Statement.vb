@@ -24,7 +24,7 @@ Partial Public Class ILMAIN
     ''' copies every row whose PR belongs to J into a new sheet, then hands the sheet and header
     ''' values to a TGPR form whose F인쇄 prints it.
     ''' </summary>
-    Private Sub wsd(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm거래명세표.Click
+    Private Sub ctm거래명세표_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm거래명세표.Click
         Dim wid As String
 
         ' When config.F단축사용금지 returns True for 10124, nothing is built or printed.
@@ -40,7 +40,7 @@ Partial Public Class ILMAIN
 
         ' row is used only for the kind lookup and for the SA text on the form; the loop below
         ' walks every row.
-        row = woe(fpS.ActiveRowIndex)
+        row = F줄번호(fpS.ActiveRowIndex)
 
         K = fpS.Cells(L1(row), f.pos("PR", True, True)).Value
         ' Related PR codes fold into one kind. For example, an active row with PR 5 or 11 gives J
@@ -143,7 +143,7 @@ Partial Public Class ILMAIN
 
         ' The sheet starts empty, so RowCount grows by exactly one per matching row.
         fpS거래명세표.RowCount = 0
-        For I = 0 To wof() - 1
+        For I = 0 To F줄수() - 1
 
             K = fpS.Cells(L1(I), f.pos("PR", True, True)).Value
 
@@ -241,8 +241,8 @@ Partial Public Class ILMAIN
             .mCust = mCust
             .mCustName = mCustName
 
-            .mJi = wmh.mJi
-            .mJiName = wmh.mJiName
+            .mJi = m전표시트.mJi
+            .mJiName = m전표시트.mJiName
 
             .mSa = mSa
             .mSaName = mSaName
@@ -265,7 +265,7 @@ Partial Public Class ILMAIN
             .lb출고액값 = lb매출액.Text
 
 
-            .RSUMEXEA = wmh.RSUMEXEA
+            .RSUMEXEA = m전표시트.RSUMEXEA
             .F인쇄()
         End With
 
@@ -276,7 +276,7 @@ Partial Public Class ILMAIN
     ''' When the customer box gets focus, its IME is set to Hangul if config.cfgFHAN_ON1 is 1 and to
     ''' Alpha if it is 2. Any other value leaves the current mode unchanged.
     ''' </summary>
-    Private Sub wse(ByVal a As Object, ByVal b As System.EventArgs) Handles tb거래처.GotFocus
+    Private Sub tb거래처_GotFocus(ByVal a As Object, ByVal b As System.EventArgs) Handles tb거래처.GotFocus
         Select Case config.cfgFHAN_ON1
             Case 1
                 tb거래처.ImeMode = System.Windows.Forms.ImeMode.Hangul
@@ -289,7 +289,7 @@ Partial Public Class ILMAIN
     ''' <summary>
     ''' Opens a GitaSuper built with 7 through F독립폼관리, passing an empty string and two False flags.
     ''' </summary>
-    Private Sub wsf(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm전표입력환경.Click
+    Private Sub ctm전표입력환경_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm전표입력환경.Click
         F독립폼관리(New GitaSuper(7), "", False, False)
     End Sub
 
