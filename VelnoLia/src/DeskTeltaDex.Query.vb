@@ -18,7 +18,7 @@ Partial Public Class DeskTeltaDex
     ''' Runs the query in a, rebuilds the grid from the result and writes the totals and the status
     ''' line; b only changes the wording of that status line.
     ''' </summary>
-    Private Sub evv(ByVal a As String, ByVal b As String)
+    Private Sub F조회실행(ByVal a As String, ByVal b As String)
 
         Dim da As OleDbDataAdapter
         Dim conn As OleDbConnection
@@ -120,7 +120,7 @@ Partial Public Class DeskTeltaDex
             esu = NullToStr(dr(eaFkVdCf4(618764)))
             esv = NullToStr(dr(eaFkVdCf4(618778)))
 
-            evq(fpS, i, est)
+            F전표내역표시(fpS, i, est)
             fpS.Cells(i, esg.pos(eaFkVdCf4(618792), True, True)).Text = esu
             fpS.Cells(i, esg.pos(eaFkVdCf4(618800), True, True)).Value = NullToNum(dr(eaFkVdCf4(618820)))
             fpS.Cells(i, esg.pos(eaFkVdCf4(618840), True, True)).Value = NullToNum(dr(eaFkVdCf4(618860)))
@@ -156,7 +156,7 @@ Partial Public Class DeskTeltaDex
         lb안내.ForeColor = Color.Blue
 
         ' Reached only after a successful load, and the cursor is restored last.
-        eua()
+        F중복검사()
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -133,10 +133,10 @@ Partial Public Class DeskTeltaDex
                 fpS.Cells(row, esg.pos(CodeVault.Entries.GetText(614870), True, True)).Text = 번호
                 fpS.Cells(row, esg.pos(CodeVault.Entries.GetText(614878), True, True)).ForeColor = SystemColors.ControlText
                 Dim 상태 As String = CStr(dr(CodeVault.Entries.GetText(614886)))
-                evq(fpS, row, 상태)
+                F전표내역표시(fpS, row, 상태)
                 dr = Nothing
             End If
-            etz(cn)
+            F전체가수금표시(cn)
             cn.Close()
             Dim fSheet As TIOSHEET = New TIOSHEET(일련번호, 번호)
             fSheet.ShowDialog()
@@ -267,10 +267,10 @@ Partial Public Class DeskTeltaDex
                     fpS.Cells(row, esg.pos(CodeVault.Entries.GetText(615246), True, True)).Text = CStr(sTio.mJunNo)
                 End If
                 est = CStr(dr(CodeVault.Entries.GetText(615254)))
-                evq(fpS, row, est)
+                F전표내역표시(fpS, row, est)
                 dr = Nothing
             End If
-            etz(cn)
+            F전체가수금표시(cn)
             cn.Close()
         End If
     End Sub

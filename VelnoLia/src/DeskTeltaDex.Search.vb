@@ -83,7 +83,7 @@ Partial Public Class DeskTeltaDex
     ''' different decoded suffix. AddYears(0) leaves the date unchanged. No Handles clause is
     ''' attached here.
     ''' </summary>
-    Private Sub eto(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F금년기간(ByVal sender As Object, ByVal e As System.EventArgs)
 
 
 
@@ -97,10 +97,10 @@ Partial Public Class DeskTeltaDex
         End Try
     End Sub
     ''' <summary>
-    ''' Like eto but works from dt1 one year back. Failures are swallowed as in the other range
+    ''' Like F금년기간 but works from dt1 one year back. Failures are swallowed as in the other range
     ''' buttons.
     ''' </summary>
-    Private Sub etp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F전년기간(ByVal sender As Object, ByVal e As System.EventArgs)
 
 
         Try
@@ -288,7 +288,7 @@ Partial Public Class DeskTeltaDex
     ''' ever appended to, so a second call would add every pair again and the combo would list them
     ''' twice.
     ''' </summary>
-    Private Sub ets()
+    Private Sub F은행코드목록()
 
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(2192) Then
 

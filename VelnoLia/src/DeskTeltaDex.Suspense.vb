@@ -23,7 +23,7 @@ Partial Public Class DeskTeltaDex
     Dim esq() As String
     ''' <summary>
     ''' est, esu and esv hold one row's values while it is written and are overwritten on the next
-    ''' row; esx is spliced into the select list of etz.
+    ''' row; esx is spliced into the select list of F전체가수금표시.
     ''' </summary>
     Dim est, esu, esv, esx As String
 
@@ -90,7 +90,7 @@ Partial Public Class DeskTeltaDex
                 esu = NullToStr(.DefaultView(i)(SJ_DTAB))
                 esv = NullToStr(.DefaultView(i)(ERP_DATAWH))
 
-                evq(Me.fp가수금S, i, est)
+                F전표내역표시(Me.fp가수금S, i, est)
                 ' The same esu value goes into both SJ_TABLEC and SJ_DTAB.
                 Me.fp가수금S.Cells(i, esg.pos(SJ_TABLEC, True, True)).Text = esu
                 ' Key columns are set through Value rather than Text, so the cells hold numbers
@@ -111,7 +111,7 @@ Partial Public Class DeskTeltaDex
     ''' Runs its own query with no date window and writes every returned row; the per-row cell
     ''' mapping matches 오늘가수금표시 column for column.
     ''' </summary>
-    Private Sub etz(ByVal dbConn As OleDbConnection)
+    Private Sub F전체가수금표시(ByVal dbConn As OleDbConnection)
         Dim DTSTR As String
         Dim dt As OleDbDataAdapter
         Dim DS As DataTable
@@ -157,7 +157,7 @@ Partial Public Class DeskTeltaDex
                 esu = NullToStr(.DefaultView(i)(SJ_DTAB))
                 esv = NullToStr(.DefaultView(i)(ERP_DATAWH))
 
-                evq(Me.fp가수금S, i, est)
+                F전표내역표시(Me.fp가수금S, i, est)
                 Me.fp가수금S.Cells(i, esg.pos(SJ_TABLEC, True, True)).Text = esu
                 Me.fp가수금S.Cells(i, esg.pos(SJ_ID_IDCODE, True, True)).Value = NullToNum(.DefaultView(i)(SJ_ID_IDCODE))
                 Me.fp가수금S.Cells(i, esg.pos(SJ_ID_NO, True, True)).Value = NullToNum(.DefaultView(i)(SJ_ID_NO))
@@ -179,7 +179,7 @@ Partial Public Class DeskTeltaDex
     ''' the same date prefix but different codes, the list gets a header line, a line "2", XYCGA,
     ''' "5" plus both codes, then a blank line.
     ''' </summary>
-    Private Sub eua()
+    Private Sub F중복검사()
         Dim i, c, j, k As Integer
         Dim BA, [AS], RW, GRBA, GRAS As String
         Dim DTSTR As String = ""

@@ -126,7 +126,7 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evp(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub F매출전표일괄발행(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' With an empty grid, or when the user answers No, the method returns before any
         ' connection is opened.
@@ -156,7 +156,7 @@ Partial Public Class DeskTeltaDex
         Dim temp전표내역 As String
 
         ' One connection serves the whole batch: every insert, read-back and update runs on it,
-        ' and it is closed only after etz.
+        ' and it is closed only after F전체가수금표시.
         Dim oleConnection As OleDbConnection = New OleDbConnection(config.ConnStr)
 
         'Connection을 엽니다.
@@ -284,7 +284,7 @@ Partial Public Class DeskTeltaDex
                 If ds매입매출.Rows.Count > 0 Then
                     ds매입매출.Rows(0).Item("전표문서") = temp순번
                     ' The details string is space-separated: key, date, time, "0", "0", 입금번호, xID.
-                    ' evq reads fields 0 to 5 by position, so field 5 shows 입금번호 and fields 3 and
+                    ' F전표내역표시 reads fields 0 to 5 by position, so field 5 shows 입금번호 and fields 3 and
                     ' 4 always show "0".
                     temp전표내역 = temp순상호 & " " & util.DTOC(config.x가상시계, False, 0) & " " & _
                                     Format(config.x가상시계, "HH:mm:ss") & " 0 0 " & _
@@ -294,16 +294,16 @@ Partial Public Class DeskTeltaDex
                     ds매입매출.Rows(0).Item("바이너리") = temp전표내역
                     dp매입매출.Update(ds매입매출)
 
-                    ' The 전표 cell shows the new number and returns to the normal colour; evq then
+                    ' The 전표 cell shows the new number and returns to the normal colour; F전표내역표시 then
                     ' fills and colours the slip detail columns.
                     fpS.Cells(행, esg.pos("전표", True, True)).Text = temp순번
                     fpS.Cells(행, esg.pos("전표", True, True)).ForeColor = SystemColors.ControlText
-                    evq(fpS, 행, temp전표내역)
+                    F전표내역표시(fpS, 행, temp전표내역)
                 End If
             End If
         Next
-        ' etz receives the connection while it is still open, before Close.
-        etz(oleConnection)
+        ' F전체가수금표시 receives the connection while it is still open, before Close.
+        F전체가수금표시(oleConnection)
         Finally
         oleConnection.Close()
         End Try
@@ -314,10 +314,10 @@ Partial Public Class DeskTeltaDex
     '====================================================================================================
     '====================================================================================================
     '====================================================================================================
-    Private Sub evq(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal 행 As Integer, ByVal 전표내역 As String)
+    Private Sub F전표내역표시(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal 행 As Integer, ByVal 전표내역 As String)
 
 
-        ' Fields 0 to 5 of the space-separated details written by evp are copied into six columns,
+        ' Fields 0 to 5 of the space-separated details written by F매출전표일괄발행 are copied into six columns,
         ' so the field order here must match the format built there.
         Dim 짤라 As String() = util.drSPLIT(전표내역, " ", 10, 1000)
         sheet.Cells(행, esg.pos("전표이용분류", True, True)).Text = 짤라(0)
@@ -441,8 +441,8 @@ Partial Public Class DeskTeltaDex
         StrWHERE = "Select * from [" & erl & "] where " & StrSQL & " order by [입금일자]"
 
 
-        ' evv receives the full query plus the normalised search text.
-        Call evv(StrWHERE, temp검색)
+        ' F조회실행 receives the full query plus the normalised search text.
+        Call F조회실행(StrWHERE, temp검색)
     End Sub
 
     '====================================================================================================
@@ -486,7 +486,7 @@ Partial Public Class DeskTeltaDex
         StrFULL쿼리 = "select *" & StrWHEREs & " " & StrFROM & "where " & StrWHERE & " and (" & StrSQL & ")"
 
 
-        ' Unlike btDB검색_Click, no search text is passed to evv here.
-        Call evv(StrFULL쿼리, "")
+        ' Unlike btDB검색_Click, no search text is passed to F조회실행 here.
+        Call F조회실행(StrFULL쿼리, "")
     End Sub
 End Class

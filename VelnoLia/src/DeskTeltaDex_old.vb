@@ -9,7 +9,7 @@ Partial Public Class DeskTeltaDex
     ''' the rows that do have one, and then redraws the screen from the same DataTable. It loads the
     ''' stored rows into dt through one adapter and builds a key for each grid row. A found key
     ''' fills the row from the stored data; a missing key adds the row to dt as new, and one
-    ''' da.Update call then writes all those additions. After eua runs, filtered views of dt append
+    ''' da.Update call then writes all those additions. After F중복검사 runs, filtered views of dt append
     ''' rows to fpS and rebuild fp가수금S, and the totals gathered in the grid pass go to lb합계. It
     ''' returns the number of rows added, or -1 when the load or the save fails.
     ''' </summary>
@@ -137,9 +137,9 @@ Partial Public Class DeskTeltaDex
                     est = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607840)))
                     esu = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607854)))
                     esv = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607868)))
-                    ' evq receives est before the cells below are written; the same order of calls
+                    ' F전표내역표시 receives est before the cells below are written; the same order of calls
                     ' repeats in both later loops.
-                    evq(fpS, i, est)
+                    F전표내역표시(fpS, i, est)
                     fpS.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607882), True, True)).Text = esu
                     fpS.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607890), True, True)).Value = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607910)))
                     fpS.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607930), True, True)).Value = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(607950)))
@@ -198,7 +198,7 @@ Partial Public Class DeskTeltaDex
         Try
             ' Update sends one insert per Added row through the builder's commands in row order.
             ' No transaction wraps the call, so rows sent before a failing one stay saved. On
-            ' failure the method returns -1 before eua and the redraw, leaving lb합계 and fp가수금S as
+            ' failure the method returns -1 before F중복검사 and the redraw, leaving lb합계 and fp가수금S as
             ' they were, while grid cells written in the loop keep their changes.
             da.Update(dt)
 
@@ -211,9 +211,9 @@ Partial Public Class DeskTeltaDex
         End Try
 
 
-        ' eua is reached only when the save succeeded, and it runs before any rows are appended
+        ' F중복검사 is reached only when the save succeeded, and it runs before any rows are appended
         ' below.
-        eua()
+        F중복검사()
 
         ' dt now holds the stored rows for the whole range plus the rows just added; this filter
         ' keeps only those its expression matches for the dt1 date, and the new Sort sets the
@@ -252,7 +252,7 @@ Partial Public Class DeskTeltaDex
                 est = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608858)))
                 esu = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608872)))
                 esv = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608886)))
-                evq(fpS, nauek, est)
+                F전표내역표시(fpS, nauek, est)
                 fpS.Cells(nauek, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608900), True, True)).Text = esu
                 fpS.Cells(nauek, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608908), True, True)).Value = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608928)))
                 fpS.Cells(nauek, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608948), True, True)).Value = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(608968)))
@@ -307,7 +307,7 @@ Partial Public Class DeskTeltaDex
                 est = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609626)))
                 esu = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609640)))
                 esv = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609654)))
-                evq(fp가수금S, i, est)
+                F전표내역표시(fp가수금S, i, est)
                 fp가수금S.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609668), True, True)).Text = esu
                 fp가수금S.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609676), True, True)).Value = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609696)))
                 fp가수금S.Cells(i, esg.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609716), True, True)).Value = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(609736)))
