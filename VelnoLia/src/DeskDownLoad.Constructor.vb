@@ -22,12 +22,12 @@ Partial Public Class DeskDownLoad
     Private aMoney, aCarNo, aTAXPRINTGUBUN, aGoldTel, aQLevel, aMobile, aIsPc As ArrayList
 
     ''' <summary>
-    ''' Counters of fox beside fnw, foc ... fom: this version, older than a week, older than a month,
+    ''' Counters of F코드연결집계 beside fnw, foc ... fom: this version, older than a week, older than a month,
     ''' the last row's code and the not-absorbed count.
     ''' </summary>
     Private fnx As Integer, fny As Integer, fnz As Integer, fod As Integer, foh As Integer, foi As Integer, foa As Integer, fob As Integer
     ''' <summary>
-    ''' Bar labels and counts that fox appends to for the month, week, day, weekday, area and
+    ''' Bar labels and counts that F코드연결집계 appends to for the month, week, day, weekday, area and
     ''' symptom charts.
     ''' </summary>
     Private vtBar월 As New ArrayList, vtSum월 As New ArrayList, vtBar월2 As New ArrayList, vtSum월2 As New ArrayList
@@ -36,10 +36,10 @@ Partial Public Class DeskDownLoad
     Private vtBar지역 As New ArrayList, vtSum지역 As New ArrayList, vtBar증상 As New ArrayList, vtSum증상 As New ArrayList
 
     ''' <summary>
-    ''' Column index of a field of the main grid Fp, looked up through foo.
+    ''' Column index of a field of the main grid Fp, looked up through m주그리드.
     ''' </summary>
     Private Function pos(ByVal nStr As String, Optional ByVal is오류창표시 As Boolean = True, Optional ByVal is확장필드검사 As Boolean = True) As Integer
-        Return foo.pos(nStr, is오류창표시, is확장필드검사)
+        Return m주그리드.pos(nStr, is오류창표시, is확장필드검사)
     End Function
 
 End Class

@@ -85,15 +85,15 @@ Partial Public Class DeskDownLoad
         Dim 선택된seq As Integer
 
         ' An empty grid reloads with seq 0; otherwise the active row's "seq" cell text is
-        ' converted with CInt and passed to fov.
+        ' converted with CInt and passed to F목록읽기.
         i = FpS.ActiveRowIndex
         If FpS.RowCount = 0 Then
-            fov(0)
+            F목록읽기(0)
             Exit Sub
         End If
 
-        선택된seq = CInt(FpS.Cells(i, foo.pos("seq", True, True)).Text)
-        fov(선택된seq)
+        선택된seq = CInt(FpS.Cells(i, m주그리드.pos("seq", True, True)).Text)
+        F목록읽기(선택된seq)
     End Sub
 
     Private Sub Fp_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Fp.MouseMove, Fp세부.MouseMove

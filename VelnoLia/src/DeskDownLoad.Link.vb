@@ -23,7 +23,7 @@ Partial Public Class DeskDownLoad
     ''' are only appended to or incremented here, never cleared, so a caller wanting fresh
     ''' totals must empty them first.
     ''' </summary>
-    Private Sub fox()
+    Private Sub F코드연결집계()
         ' When this check fails the method does nothing at all: the counters keep their old
         ' values, the title is unchanged and ctm세부조회 stays as it was.
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(2580) Then

@@ -2,11 +2,11 @@ Partial Public Class DeskDownLoad
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Becomes True only as the last step of fot, after every grid and combo box has been set up.
+    ''' Becomes True only as the last step of DeskDownLoad_Load, after every grid and combo box has been set up.
     ''' </summary>
     Dim fmx As Boolean    '폼로드완료 체크
     ''' <summary>
-    ''' Holds the saved layout string read in fou. Chars 1-18 hold four form values, and the rest
+    ''' Holds the saved layout string read in F화면배치복원. Chars 1-18 hold four form values, and the rest
     ''' holds three-char column widths.
     ''' </summary>
     Dim fmz   As String
@@ -14,27 +14,27 @@ Partial Public Class DeskDownLoad
     Dim fnb As String
     Dim fnc As String
     ''' <summary>
-    ''' foo wraps the main grid and fop wraps the detail grid. Both get the same field list, so a
-    ''' column index from foo.pos is valid on either sheet.
+    ''' m주그리드 wraps the main grid and m세부그리드 wraps the detail grid. Both get the same field list, so a
+    ''' column index from m주그리드.pos is valid on either sheet.
     ''' </summary>
-    Dim foo, fop As fp유틸
+    Dim m주그리드, m세부그리드 As fp유틸
 
     ''' <summary>
     ''' Runs once when the screen starts and prepares both grids with the same column list, then
     ''' locks, freezes, wraps and colours their columns. After that it restores the saved layout,
     ''' starts the first load and fills the two choice boxes. The steps are in this order because
-    ''' fou sizes columns by index and fov(0) expects the grids to be built already.
+    ''' F화면배치복원 sizes columns by index and F목록읽기(0) expects the grids to be built already.
     ''' </summary>
-    Private Sub fot(ByVal a As System.Object, ByVal b As System.EventArgs) Handles MyBase.Load
+    Private Sub DeskDownLoad_Load(ByVal a As System.Object, ByVal b As System.EventArgs) Handles MyBase.Load
         ' Leaves the whole setup undone when this check returns True.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(2568) = True Then Exit Sub
 
         If config.xJIGWON <> ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652482) Then Close()
 
-        ' Both wrappers must exist before any foo.pos call below, since pos looks up column
+        ' Both wrappers must exist before any m주그리드.pos call below, since pos looks up column
         ' indexes in the field list defined here.
-        foo = New fp유틸(Fp) : fop = New fp유틸(Fp세부) : mCol = foo
-        With foo
+        m주그리드 = New fp유틸(Fp) : m세부그리드 = New fp유틸(Fp세부) : mCol = m주그리드
+        With m주그리드
             .spFIELD = New String(,) {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652488), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652496), "", ""}, _
                             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652504), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652518), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652526), "", ""}, _
                             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652538), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652552), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652560), "", ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652574), "", ""}, _
@@ -48,11 +48,11 @@ Partial Public Class DeskDownLoad
             .spEXTEND = New String(,) {}
             .fp정의(False, True)
         End With
-        With fop
+        With m세부그리드
             ' This assigns the same array reference rather than a copy, so both sheets define
             ' identical columns in identical order.
-            .spFIELD = foo.spFIELD
-            .spEXTEND = foo.spEXTEND
+            .spFIELD = m주그리드.spFIELD
+            .spEXTEND = m주그리드.spEXTEND
             .fp정의(False, True)
         End With
         ' The detail grid starts empty until something fills it.
@@ -67,12 +67,12 @@ Partial Public Class DeskDownLoad
             .ColumnHeader.Columns(0, .ColumnCount - 1).CellType = util_Farpoint.TxtCell
 
             ' These two columns stay editable on the otherwise locked main sheet.
-            .Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652832), True, True)).Locked = False
-            .Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652840), True, True)).Locked = False
+            .Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652832), True, True)).Locked = False
+            .Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652840), True, True)).Locked = False
             ' Adding 1 turns the column index into a count, so that column and every one to its
             ' left stay fixed while scrolling sideways. Index 3 freezes columns 0-3.
-            .FrozenColumnCount = foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652852), True, True) + 1
-            FpS세부.FrozenColumnCount = foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652860), True, True) + 1
+            .FrozenColumnCount = m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652852), True, True) + 1
+            FpS세부.FrozenColumnCount = m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652860), True, True) + 1
 
             .SelectionPolicy = FarPoint.Win.Spread.Model.SelectionPolicy.Single
             .SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
@@ -101,18 +101,18 @@ Partial Public Class DeskDownLoad
         ' text grows down instead of being cut off.
         Dim ct As New FarPoint.Win.Spread.CellType.TextCellType
         ct.WordWrap = True : ct.Multiline = True
-        FpS.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652876), True, True)).CellType = ct
-        FpS.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652888), True, True)).CellType = ct
-        FpS.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652900), True, True)).CellType = ct
-        FpS.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652912), True, True)).CellType = ct
-        FpS.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652922), True, True)).CellType = ct
+        FpS.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652876), True, True)).CellType = ct
+        FpS.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652888), True, True)).CellType = ct
+        FpS.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652900), True, True)).CellType = ct
+        FpS.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652912), True, True)).CellType = ct
+        FpS.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652922), True, True)).CellType = ct
 
-        ' Using foo.pos here works because fop has the same field list.
-        FpS세부.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652930), True, True)).CellType = ct
-        FpS세부.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652942), True, True)).CellType = ct
-        FpS세부.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652954), True, True)).CellType = ct
-        FpS세부.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652966), True, True)).CellType = ct
-        FpS세부.Columns(foo.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652976), True, True)).CellType = ct
+        ' Using m주그리드.pos here works because m세부그리드 has the same field list.
+        FpS세부.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652930), True, True)).CellType = ct
+        FpS세부.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652942), True, True)).CellType = ct
+        FpS세부.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652954), True, True)).CellType = ct
+        FpS세부.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652966), True, True)).CellType = ct
+        FpS세부.Columns(m주그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(652976), True, True)).CellType = ct
 
         ' A value of 0 selects the dark skin and resets the form to the system control colour. Any
         ' other value selects the yellow skin and leaves the form colour as is.
@@ -131,8 +131,8 @@ Partial Public Class DeskDownLoad
         Next
 
         ' Saved sizes are applied before the first load, so the grid opens at its restored widths.
-        fou()
-        fov(0)
+        F화면배치복원()
+        F목록읽기(0)
         ' Only search modes 6 and 7 start with the timer running and the auto-refresh menu item
         ' ticked.
         If p검색조건 = 6 Or p검색조건 = 7 Then
@@ -150,7 +150,7 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' Restores the form's placement and each column's width from one saved config string.
     ''' </summary>
-    Private Sub fou()
+    Private Sub F화면배치복원()
         ' When this check is False, the designer's sizes stay unchanged.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(2572) = False Then Exit Sub
 
@@ -178,7 +178,7 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' Hides the main grid and shows pb시디 before handing the same argument on to fow.
     ''' </summary>
-    Private Sub fov(Optional ByVal a As Integer = 0)
+    Private Sub F목록읽기(Optional ByVal a As Integer = 0)
         Fp.Visible = False : pb시디.Visible = True
         LoadList(a)
     End Sub

@@ -15,15 +15,15 @@ Partial Public Class DeskDownLoad
     Private fmo, fmp As System.Data.OleDb.OleDbCommandBuilder
 
     ''' <summary>
-    ''' fmq, fms and fmu hold the 일일통계 table loaded by fph. fmr, fmt and fmv hold the single 거래처마스타
-    ''' row that fpf loads.
+    ''' fmq, fms and fmu hold the 일일통계 table loaded by F일일통계읽기. fmr, fmt and fmv hold the single 거래처마스타
+    ''' row that bt상호일치_Click loads.
     ''' </summary>
     Private fmq, fmr As System.Data.OleDb.OleDbDataAdapter
     Private fms, fmt As DataTable
     Private fmu, fmv As DataView
 
     ''' <summary>
-    ''' fpj reads these lists in label/value pairs: fne/fnf, fnq/fnr, fns/fnt, fnu/fnv, fno/fnp,
+    ''' F그래프시트작성 reads these lists in label/value pairs: fne/fnf, fnq/fnr, fns/fnt, fnu/fnv, fno/fnp,
     ''' fng/fnh and fni/fnj. The value list sets the row count, so the label list must have at least
     ''' as many entries.
     ''' </summary>
@@ -42,7 +42,7 @@ Partial Public Class DeskDownLoad
     Private fnu As ArrayList
     Private fnv As ArrayList
     ''' <summary>
-    ''' fpj uses these counters in cases 4, 5 and 7. In case 7, fnw=120, foc=100 and fom=90 give 신규
+    ''' F그래프시트작성 uses these counters in cases 4, 5 and 7. In case 7, fnw=120, foc=100 and fom=90 give 신규
     ''' 20, 해지 10 and 전체 90.
     ''' </summary>
     Private fnw As Integer, foc As Integer, foe As Integer, fof As Integer, fog As Integer
@@ -52,7 +52,7 @@ Partial Public Class DeskDownLoad
     ''' Matches the active row to the selected customer and writes the id back to the database. It
     ''' then loads that customer's master row and fills in the master fields that are blank.
     ''' </summary>
-    Private Sub fpf(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt상호일치.Click
+    Private Sub bt상호일치_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt상호일치.Click
         Dim il, i9, iz As Integer, isf As String
         Dim ix As Integer
         il = FpS.ActiveRowIndex
@@ -67,17 +67,17 @@ Partial Public Class DeskDownLoad
 
         iz = cb거래처.SelectedIndex
         i9 = util.SUBS(cb거래처.Items(iz), 4, 6)
-        FpS.Cells(il, foo.pos("기록인")).Value = i9
-        FpS.Cells(il, foo.pos("배경색")).BackColor = Color.White
-        FpS.Cells(il, foo.pos("전경색")).ForeColor = Color.Black
+        FpS.Cells(il, m주그리드.pos("기록인")).Value = i9
+        FpS.Cells(il, m주그리드.pos("배경색")).BackColor = Color.White
+        FpS.Cells(il, m주그리드.pos("전경색")).ForeColor = Color.Black
         ' The row is found by 순서 rather than by grid position, because the order of the grid and
         ' the order of the view can differ.
-        ix = FpS.Cells(il, foo.pos("순서")).Value
+        ix = FpS.Cells(il, m주그리드.pos("순서")).Value
         ' The name is captured here because the 상호 cell may be overwritten below, and the 업태 rule
         ' needs the original text.
-        isf = FpS.Cells(il, foo.pos("상호")).Text
+        isf = FpS.Cells(il, m주그리드.pos("상호")).Text
 
-        ' DataView.Find needs the view sorted on the column it searches. fpm sets the same sort
+        ' DataView.Find needs the view sorted on the column it searches. F행제외 sets the same sort
         ' order.
         fml.Sort = "순서"
         Dim ddr As Integer
@@ -110,9 +110,9 @@ Partial Public Class DeskDownLoad
             ' When the master name is blank, the downloaded name goes into the master, and the
             ' grid cell then shows the 홈페이지 text instead.
             If fmv(ddr2)("상호") = "" Then
-                fmv(ddr2)("상호") = FpS.Cells(il, foo.pos("상호")).Text
+                fmv(ddr2)("상호") = FpS.Cells(il, m주그리드.pos("상호")).Text
 
-                FpS.Cells(il, foo.pos("상호")).Text = FpS.Cells(il, foo.pos("홈페이지")).Text
+                FpS.Cells(il, m주그리드.pos("상호")).Text = FpS.Cells(il, m주그리드.pos("홈페이지")).Text
             End If
 
             ' When the master 업태 is blank, the first character of the original name picks the
@@ -122,13 +122,13 @@ Partial Public Class DeskDownLoad
             If fmv(ddr2)("업태") = "" Then
                 Dim a1 As String = util.drLEFT(isf, 1)
                 If a1 = "０" Then
-                    FpS.Cells(il, foo.pos("업태")).Text = "의원"
+                    FpS.Cells(il, m주그리드.pos("업태")).Text = "의원"
                 ElseIf a1 = "１" Then
-                    FpS.Cells(il, foo.pos("업태")).Text = "치과"
+                    FpS.Cells(il, m주그리드.pos("업태")).Text = "치과"
                 ElseIf a1 = "２" Or a1 = "３" Then
-                    FpS.Cells(il, foo.pos("업태")).Text = "한의" & util.SUBS(isf, 2, 10000000).Trim
+                    FpS.Cells(il, m주그리드.pos("업태")).Text = "한의" & util.SUBS(isf, 2, 10000000).Trim
                 End If
-                fmv(ddr2)("ADSL암호") = FpS.Cells(il, foo.pos("ADSL암호")).Text
+                fmv(ddr2)("ADSL암호") = FpS.Cells(il, m주그리드.pos("ADSL암호")).Text
             End If
             ' Master changes are saved only when the customer row was found.
             fmr.Update(fmt)
@@ -143,7 +143,7 @@ Partial Public Class DeskDownLoad
     ''' Opens the XBROW search dialog modally, with the active row's name as both the search text
     ''' and the search string. The cursor returns to normal after the dialog closes.
     ''' </summary>
-    Private Sub fpg(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt상호등록.Click
+    Private Sub bt상호등록_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt상호등록.Click
         Dim ir As XBROW
         Dim is7 As String, i9, il As Integer
 
@@ -151,7 +151,7 @@ Partial Public Class DeskDownLoad
 
         il = FpS.ActiveRowIndex
         i9 = cb거래처.SelectedIndex
-        is7 = FpS.Cells(il, foo.pos("상호")).Text
+        is7 = FpS.Cells(il, m주그리드.pos("상호")).Text
 
         ir = New XBROW
         ir.WORK = "상담"
@@ -171,7 +171,7 @@ Partial Public Class DeskDownLoad
     ''' Loads the whole 일일통계 table into fms. The fmu view is sorted by 일자 so that a date can be
     ''' looked up with Find.
     ''' </summary>
-    Private Sub fph()
+    Private Sub F일일통계읽기()
         Cursor = Cursors.WaitCursor
         fmq = New System.Data.OleDb.OleDbDataAdapter("select * from 일일통계", fmn)
         fmo = New System.Data.OleDb.OleDbCommandBuilder(fmq)
@@ -187,9 +187,9 @@ Partial Public Class DeskDownLoad
 
     ''' <summary>
     ''' After a Yes answer, clears 기록인 and 이동순서 on every entry and saves them in one Update before
-    ''' calling fov(0).
+    ''' calling F목록읽기(0).
     ''' </summary>
-    Private Sub fpi(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F기록초기화(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim il As Integer
 
         If MsgBox("실행", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
@@ -204,7 +204,7 @@ Partial Public Class DeskDownLoad
         Next
         fmi.Update(fmk)
 
-        fov(0)
+        F목록읽기(0)
 
         Cursor = Cursors.Arrow
     End Sub
@@ -213,7 +213,7 @@ Partial Public Class DeskDownLoad
     ''' Builds a two-column label/value sheet, detached from any form, for the chart type picked in
     ''' cb그래프. It does this only for the client value 단성.
     ''' </summary>
-    Private Sub fpj()
+    Private Sub F그래프시트작성()
         If FN.DB.Client = "단성" Then
             Dim sprd As FarPoint.Win.Spread.FpSpread
             Dim wss As FarPoint.Win.Spread.SheetView
@@ -334,9 +334,9 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' fmx keeps a selection change from rebuilding the sheet until it is set.
     ''' </summary>
-    Private Sub fpk(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb그래프.SelectedIndexChanged
+    Private Sub cb그래프_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb그래프.SelectedIndexChanged
         If fmx Then
-            fpj()
+            F그래프시트작성()
         End If
 
     End Sub
@@ -350,19 +350,19 @@ Partial Public Class DeskDownLoad
     ''' only for the client value 단성. When ask is True, it first asks for confirmation, with the
     ''' row's name as the title.
     ''' </summary>
-    Private Sub fpm(ByVal row As Integer, Optional ByVal ask As Boolean = False)
+    Private Sub F행제외(ByVal row As Integer, Optional ByVal ask As Boolean = False)
         Dim ar As Integer
 
         If FN.DB.Client = "단성" Then
             If ask Then
-                If MsgBox("제외", MsgBoxStyle.YesNo, FpS.Cells(row, foo.pos("상호")).Text) = MsgBoxResult.No Then Exit Sub
+                If MsgBox("제외", MsgBoxStyle.YesNo, FpS.Cells(row, m주그리드.pos("상호")).Text) = MsgBoxResult.No Then Exit Sub
             End If
 
-            FpS.Cells(row, foo.pos("기록인")).Value = -1
-            FpS.Cells(row, foo.pos("배경색")).BackColor = Color.White
-            FpS.Cells(row, foo.pos("전경색")).ForeColor = Color.Black
+            FpS.Cells(row, m주그리드.pos("기록인")).Value = -1
+            FpS.Cells(row, m주그리드.pos("배경색")).BackColor = Color.White
+            FpS.Cells(row, m주그리드.pos("전경색")).ForeColor = Color.Black
 
-            ar = FpS.Cells(row, foo.pos("순서")).Value
+            ar = FpS.Cells(row, m주그리드.pos("순서")).Value
 
             fml.Sort = "순서"
             Dim ddr As Integer
@@ -383,7 +383,7 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' Copies every FpS column width onto the same column index in FpS세부.
     ''' </summary>
-    Private Sub fpn(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp.ColumnWidthChanged
+    Private Sub Fp_ColumnWidthChanged(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles Fp.ColumnWidthChanged
         Dim ir As Integer
         For ir = 0 To FpS.ColumnCount - 1
             FpS세부.Columns(ir).Width = FpS.Columns(ir).Width
@@ -393,19 +393,19 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' Stores the MainUt.F순상호 result for the active row's name in config.x상담창_상호검색.
     ''' </summary>
-    Private Sub fpo(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm서비스등록으로검색.Click
+    Private Sub ctm서비스등록으로검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm서비스등록으로검색.Click
         Dim il As Integer
         il = FpS.ActiveRowIndex
-        config.x상담창_상호검색 = MainUt.F순상호(FpS.Cells(il, foo.pos("상호")).Text)
+        config.x상담창_상호검색 = MainUt.F순상호(FpS.Cells(il, m주그리드.pos("상호")).Text)
     End Sub
 
     ''' <summary>
     ''' Excludes the active row after asking for confirmation.
     ''' </summary>
-    Private Sub fpp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm상호제외.Click
+    Private Sub ctm상호제외_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm상호제외.Click
         Dim il As Integer
         il = FpS.ActiveRowIndex
-        fpm(il, True)
+        F행제외(il, True)
     End Sub
 
     ''' <summary>
@@ -415,7 +415,7 @@ Partial Public Class DeskDownLoad
     ''' plus the first 8 characters of its address and homepage. For example, 123-45-67890 is
     ''' flagged and 123-45-00000 is not.
     ''' </summary>
-    Private Sub fpq(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm동맥검색.Click
+    Private Sub ctm동맥검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm동맥검색.Click
 
         If FN.DB.Client = "동맥" Then Exit Sub
         Cursor = Cursors.WaitCursor
@@ -431,12 +431,12 @@ Partial Public Class DeskDownLoad
 
 
         For il = 0 To FpS.RowCount - 1
-            is2 = FpS.Cells(il, foo.pos("상호")).Text
+            is2 = FpS.Cells(il, m주그리드.pos("상호")).Text
             w = Split(is2, " ")
 
             ' The words are split before any text is appended. A row visited later splits its name
             ' as already extended by earlier matches.
-            If FpS.Cells(il, foo.pos("기록인")).Value = 0 Or FpS.Cells(il, foo.pos("기록인")).Value = -1 Then
+            If FpS.Cells(il, m주그리드.pos("기록인")).Value = 0 Or FpS.Cells(il, m주그리드.pos("기록인")).Value = -1 Then
                 For i1 = il + 1 To FpS.RowCount - 1
                     bl6 = False
                     For i9 = 0 To w.Length - 1
@@ -445,24 +445,24 @@ Partial Public Class DeskDownLoad
 
                             ' A positive util.drAT result counts as a hit. Exit For leaves the
                             ' matched word in is2 for the 00000 test.
-                            If util.drAT(is2, FpS.Cells(i1, foo.pos("상호")).Text, 0) > 0 Then bl6 = True : Exit For
+                            If util.drAT(is2, FpS.Cells(i1, m주그리드.pos("상호")).Text, 0) > 0 Then bl6 = True : Exit For
                         End If
                     Next
 
                     If bl6 Then
                         If util.drRIGHT(is2, 5) <> "00000" Then
-                            FpS.Cells(il, foo.pos("상호")).Text = FpS.Cells(il, foo.pos("상호")).Text & (i1 + 1) & "번째," & FpS.Cells(i1, foo.pos("상호")).Text & "번째,코드:" & ilj & "," & util.drLEFT(FpS.Cells(i1, foo.pos("주소")).Text, 8) & "," & util.drLEFT(FpS.Cells(i1, foo.pos("홈페이지")).Text, 8)
-                            FpS.Cells(i1, foo.pos("상호")).Text = FpS.Cells(i1, foo.pos("상호")).Text & (il + 1) & "번째," & FpS.Cells(il, foo.pos("상호")).Text & "번째,코드:" & ilj & "," & util.drLEFT(FpS.Cells(il, foo.pos("주소")).Text, 8) & "," & util.drLEFT(FpS.Cells(il, foo.pos("홈페이지")).Text, 8)
+                            FpS.Cells(il, m주그리드.pos("상호")).Text = FpS.Cells(il, m주그리드.pos("상호")).Text & (i1 + 1) & "번째," & FpS.Cells(i1, m주그리드.pos("상호")).Text & "번째,코드:" & ilj & "," & util.drLEFT(FpS.Cells(i1, m주그리드.pos("주소")).Text, 8) & "," & util.drLEFT(FpS.Cells(i1, m주그리드.pos("홈페이지")).Text, 8)
+                            FpS.Cells(i1, m주그리드.pos("상호")).Text = FpS.Cells(i1, m주그리드.pos("상호")).Text & (il + 1) & "번째," & FpS.Cells(il, m주그리드.pos("상호")).Text & "번째,코드:" & ilj & "," & util.drLEFT(FpS.Cells(il, m주그리드.pos("주소")).Text, 8) & "," & util.drLEFT(FpS.Cells(il, m주그리드.pos("홈페이지")).Text, 8)
                             in1(i1) = -1
                         End If
                     End If
                 Next
             End If
 
-            ' Every row whose 조건인덱스 is zero or less is passed to fpc, whether or not it was
+            ' Every row whose 조건인덱스 is zero or less is passed to F상호검색, whether or not it was
             ' matched.
-            If FpS.Cells(il, foo.pos("조건인덱스")).Value <= 0 Then
-                fpc(il)
+            If FpS.Cells(il, m주그리드.pos("조건인덱스")).Value <= 0 Then
+                F상호검색(il)
             End If
         Next
         Cursor = Cursors.Arrow
@@ -471,7 +471,7 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' Opens the BackUpHomePage dialog modally.
     ''' </summary>
-    Private Sub fpr(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm백업HomePage.Click
+    Private Sub ctm백업HomePage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm백업HomePage.Click
         Dim ir As BackUpHomePage
         ir = New BackUpHomePage()
         ir.ShowDialog()

@@ -15,15 +15,15 @@ Partial Public Class DeskDownLoad
 #Region "폼 시작"
 
     ''' <summary>
-    ''' On each tick, when fmx is True and the 자동갱신 menu item is checked, foy reruns fov(0). It
+    ''' On each tick, when fmx is True and the 자동갱신 menu item is checked, Timer1_Tick reruns F목록읽기(0). It
     ''' then stops and restarts Timer1, so the next interval is counted from the end of the
     ''' refresh rather than from the previous tick.
     ''' </summary>
-    Private Sub foy(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If fmx = False Then Exit Sub
         If Me.ctm자동갱신.Checked = True Then
             fmx = False
-            Call fov(0)
+            Call F목록읽기(0)
             Me.Timer1.Stop()
             Me.Timer1.Start()
             fmx = True
@@ -39,13 +39,13 @@ Partial Public Class DeskDownLoad
     ''' Searches dt_history for company names that contain tb상호's text anywhere, newest first.
     ''' Single quotes are doubled so a name such as O'Neil stays inside the SQL string literal.
     ''' </summary>
-    Private Sub foz(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt상호.Click
+    Private Sub bt상호_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt상호.Click
         p검색조건 = 0
         pSQL검색 = "SELECT dt_history.D_DATE, dt_history.D_telno1," & ControlChars.CrLf & _
 "  dt_history.d_company, dt_history.D_RECUSER " & ControlChars.CrLf & _
 "  FROM dt_history" & ControlChars.CrLf & _
 "  WHERE (((dt_history.d_company) Like '%" & Replace(tb상호.Text, "'", "''") & "%'))order by DT_HISTORY.D_DATE desc"
-        Call fov(0)
+        Call F목록읽기(0)
 
     End Sub
 
@@ -55,15 +55,15 @@ Partial Public Class DeskDownLoad
 
     ''' <summary>
     ''' Opens GUR_HIS as a modal dialog for the active row's 이력no. A zero or negative number
-    ''' goes to fpe instead, which runs the company search on the active row.
+    ''' goes to bt상호검색_Click instead, which runs the company search on the active row.
     ''' </summary>
-    Private Sub fpa(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm최근거래현황.Click
+    Private Sub ctm최근거래현황_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm최근거래현황.Click
         '이력번호가  있음
         Dim 이력no As Integer
-        ' fpa always uses ActiveRowIndex, which is why fpb moves the active cell to the
+        ' ctm최근거래현황_Click always uses ActiveRowIndex, which is why Fp_CellClick moves the active cell to the
         ' clicked row before calling it.
         Dim 현재행 As Integer = Me.FpS.ActiveRowIndex
-        이력no = Me.FpS.Cells(현재행, foo.pos("이력no", True, True)).Value
+        이력no = Me.FpS.Cells(현재행, m주그리드.pos("이력no", True, True)).Value
         ' Under Option Strict Off, an empty 이력no cell converts to 0, so such rows take the
         ' search path.
         If 이력no > 0 Then
@@ -72,7 +72,7 @@ Partial Public Class DeskDownLoad
             DX.MinimizeBox = False
             DX.ShowDialog()
         Else
-            fpe(sender, e)
+            bt상호검색_Click(sender, e)
         End If
 
     End Sub
@@ -82,11 +82,11 @@ Partial Public Class DeskDownLoad
 #Region "FP_CELLCLICK"
 
     ''' <summary>
-    ''' Every click clears cb거래처. A right click also opens the row's details through fpa. Every
+    ''' Every click clears cb거래처. A right click also opens the row's details through ctm최근거래현황_Click. Every
     ''' click then rebuilds FpS세부 from the FpS rows whose 번호2 text is found in one of the pieces
     ''' of the clicked row's 거래처번호.
     ''' </summary>
-    Private Sub fpb(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp.CellClick
+    Private Sub Fp_CellClick(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp.CellClick
 
         Me.cb거래처.Items.Clear()
         Me.cb거래처.Text = ""
@@ -104,21 +104,21 @@ Partial Public Class DeskDownLoad
         Dim ky As Integer
         Dim kkk As Integer
 
-        ' SetActiveCell and AddSelection must run before fpa, because fpa reads ActiveRowIndex
+        ' SetActiveCell and AddSelection must run before ctm최근거래현황_Click, because ctm최근거래현황_Click reads ActiveRowIndex
         ' and not e.Row.
         If e.Button = MouseButtons.Right Then
             Me.FpS.SetActiveCell(현재행, 0)
             Me.FpS.AddSelection(현재행, 0, 1, 1)
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call fpa(sender, e)
+            Call ctm최근거래현황_Click(sender, e)
         End If
 
-        h1 = Me.FpS.Cells(현재행, foo.pos("번호2", True, True)).Text
+        h1 = Me.FpS.Cells(현재행, m주그리드.pos("번호2", True, True)).Text
         h1 = STRT(h1, "-", "") '20110408
         h1 = STRT(h1, "(", "") '20110408
         h1 = STRT(h1, ")", "") '20110408
 
-        거래처번호 = FpS.Cells(현재행, foo.pos("거래처번호", True, True)).Text
+        거래처번호 = FpS.Cells(현재행, m주그리드.pos("거래처번호", True, True)).Text
         전화번호 = Split(거래처번호, "')")  '전화번호1을 배열로 가져오기
         ' Resetting FpS세부 to zero rows makes each click rebuild the list instead of appending
         ' to the previous one.
@@ -130,10 +130,10 @@ Partial Public Class DeskDownLoad
         ' the clicked row's 거래처번호.
         For ky = 0 To Me.FpS.RowCount - 1
             kkk = 0
-            이력no = Me.FpS.Cells(ky, foo.pos("이력no", True, True)).Value
+            이력no = Me.FpS.Cells(ky, m주그리드.pos("이력no", True, True)).Value
             세부행 = fml.Find(이력no) '이력번호찾기
             '거래처번호 있을때 번호2 존재하면 검색
-            번호 = FpS.Cells(ky, foo.pos("번호2", True, True)).Text
+            번호 = FpS.Cells(ky, m주그리드.pos("번호2", True, True)).Text
             번호 = STRT(번호, "-", "") '20110408
             번호 = STRT(번호, "(", "") '20110408
             번호 = STRT(번호, ")", "")
@@ -146,7 +146,7 @@ Partial Public Class DeskDownLoad
                     ' 99999 is ignored.
                     If 업체전화.Length = 12 Then
                         If drRIGHT(업체전화, 5) <> "99999" Then
-                            If drAT(업체전화, FpS.Cells(ky, foo.pos("번호2", True, True)).Text, False) > 0 Then '번호를 찾아야함 20110323 계약추가한곳
+                            If drAT(업체전화, FpS.Cells(ky, m주그리드.pos("번호2", True, True)).Text, False) > 0 Then '번호를 찾아야함 20110323 계약추가한곳
                                 ' kkk counts the matches for the current row and is reset to 0
                                 ' for each new row.
                                 kkk += 1
@@ -161,8 +161,8 @@ Partial Public Class DeskDownLoad
                                     ' When the source 대표번호 is empty, the detail row's 대표번호
                                     ' gets the source row's 1-based position. For example, ky
                                     ' = 4 shows 5.
-                                    If FpS.Cells(ky, foo.pos("대표번호", True, True)).Text = "" Then '20110308
-                                        FpS세부.Cells(FpS세부.RowCount - 1, foo.pos("대표번호", True, True)).Text = ky + 1
+                                    If FpS.Cells(ky, m주그리드.pos("대표번호", True, True)).Text = "" Then '20110308
+                                        FpS세부.Cells(FpS세부.RowCount - 1, m주그리드.pos("대표번호", True, True)).Text = ky + 1
                                     End If
                                 Next
                                 ' Leaving the piece loop at the first match means each FpS row
@@ -181,11 +181,11 @@ Partial Public Class DeskDownLoad
 
     ''' <summary>
     ''' Matches row 행 to an account. Rows with an empty cleaned name, or with a cleaned 번호2
-    ''' shorter than 7 characters or a 전화번호2 rejected by SAUPCHK (unless 강제검색), go to fpm(행,
+    ''' shorter than 7 characters or a 전화번호2 rejected by SAUPCHK (unless 강제검색), go to F행제외(행,
     ''' False). Otherwise DT_HISTORY is searched by name, and the first record that matches on
     ''' phone or on ii supplies d_com_NO.
     ''' </summary>
-    Private Sub fpc(ByVal 행 As Integer, Optional ByVal 안내표시 As Boolean = True, Optional ByVal 강제검색 As Boolean = False)
+    Private Sub F상호검색(ByVal 행 As Integer, Optional ByVal 안내표시 As Boolean = True, Optional ByVal 강제검색 As Boolean = False)
         '상호검색함수, 선택된 행에 대해서.
         '1.업체명 검색
         '2.전화번호 검색 only '검색자 10을 찾는다. 회사번호가 정확..
@@ -200,28 +200,28 @@ Partial Public Class DeskDownLoad
         Dim index As Integer
         결과전화 = ""
         결과 = ""
-        검색업체 = STRT(FpS.Cells(행, foo.pos("상호", True, True)).Text, "(주)", "") '검색조건 시작
+        검색업체 = STRT(FpS.Cells(행, m주그리드.pos("상호", True, True)).Text, "(주)", "") '검색조건 시작
         검색업체 = STRT(검색업체, "", "")
         검색업체 = STRT(검색업체, "", "")
         If SUBS(검색업체, 1, 1) = " " Then 검색업체 = SUBS(검색업체, 2, 10000000).Trim
         ' An empty name would match every record in the LIKE query, so this case is sent to
-        ' fpm instead.
+        ' F행제외 instead.
         If 검색업체.Length = 0 Then '20110427 검색조건은 이걸 빼면 문제가있음.
-            Call fpm(행, False)
+            Call F행제외(행, False)
             Exit Sub
         End If
         '모바일에서 전화를 거를했을때 이력번호를 찾아야함 20110113
-        검색전화 = FpS.Cells(행, foo.pos("번호2", True, True)).Text
+        검색전화 = FpS.Cells(행, m주그리드.pos("번호2", True, True)).Text
         검색전화 = STRT(검색전화, "-", "")
         검색전화 = STRT(검색전화, "(", "")
         검색전화 = STRT(검색전화, ")", "").Trim
         If 검색전화.Length < 7 Then
             If 강제검색 = False Then
-                Call fpm(행, False)
+                Call F행제외(행, False)
                 Exit Sub
             End If
         End If
-        ii = FpS.Cells(행, foo.pos("전화번호2", True, True)).Text
+        ii = FpS.Cells(행, m주그리드.pos("전화번호2", True, True)).Text
         ii = STRT(ii, "-", "")
         If SUBS(ii, 1, 1) = " " Then ii = SUBS(ii, 2, 10000000).Trim
         ' When drAT finds no "010" in ii, ii is regrouped 3-2-5 by SUBS before SAUPCHK. For
@@ -229,7 +229,7 @@ Partial Public Class DeskDownLoad
         If drAT("010", ii, False) = 0 Then ii = SUBS(ii, 1, 3) + "-" + SUBS(ii, 4, 2) + "-" + SUBS(ii, 6, 5) + ""
         If SAUPCHK(ii) = False Then
             If 강제검색 = False Then
-                Call fpm(행, False)
+                Call F행제외(행, False)
                 Exit Sub
             End If
 
@@ -238,7 +238,7 @@ Partial Public Class DeskDownLoad
         ' cleaned company name.
         ii = STRT(ii, "-", "").Trim
         ' This connection is also passed to fpd, so it must still be open when fpd runs. It is
-        ' closed at the end of fpc.
+        ' closed at the end of F상호검색.
         cn1 = New OleDb.OleDbConnection(ConnStr)
         cn1.Open()
         Try
@@ -291,10 +291,10 @@ Partial Public Class DeskDownLoad
             ' Because reading stops at the match, item 찾은수 - 1 is the matched record, and the
             ' combo box shows it.
             Me.cb거래처.Text = Me.cb거래처.Items(찾은수 - 1)
-            FpS.Cells(행, foo.pos("거래처번호", True, True)).Value = 거래처번호
-            FpS.Cells(행, foo.pos("거래처번호", True, True)).BackColor = Color.White
-            FpS.Cells(행, foo.pos("거래처번호", True, True)).ForeColor = Color.Black
-            이력번호 = FpS.Cells(행, foo.pos("이력no", True, True)).Value
+            FpS.Cells(행, m주그리드.pos("거래처번호", True, True)).Value = 거래처번호
+            FpS.Cells(행, m주그리드.pos("거래처번호", True, True)).BackColor = Color.White
+            FpS.Cells(행, m주그리드.pos("거래처번호", True, True)).ForeColor = Color.Black
+            이력번호 = FpS.Cells(행, m주그리드.pos("이력no", True, True)).Value
             ' If the history row is not found in fml, the message asks the user to reload, and
             ' nothing is saved.
             index = fml.Find(이력번호)
@@ -343,10 +343,10 @@ Partial Public Class DeskDownLoad
         Dim 거래처번호 As Integer
         Dim 번호, n1, HHI As String
         Dim co1 As OleDb.OleDbCommand
-        거래처번호 = FpS.Cells(행, foo.pos("거래처번호", True, True)).Value '거래처에서 받아옴
-        n1 = FpS.Cells(행, foo.pos("대표번호", True, True)).Text '거래처에서 받아옴
+        거래처번호 = FpS.Cells(행, m주그리드.pos("거래처번호", True, True)).Value '거래처에서 받아옴
+        n1 = FpS.Cells(행, m주그리드.pos("대표번호", True, True)).Text '거래처에서 받아옴
         번호 = ""
-        HHI = STRT(FpS.Cells(행, foo.pos("번호2", True, True)).Text, "(", "")
+        HHI = STRT(FpS.Cells(행, m주그리드.pos("번호2", True, True)).Text, "(", "")
         HHI = STRT(HHI, ")", "")
         If SUBS(HHI, 1, 1) = " " Then HHI = SUBS(HHI, 2, 10000000).Trim
         'd_sinfo '위치와 관련된 것
@@ -376,14 +376,14 @@ Partial Public Class DeskDownLoad
         ' for 번호.
         co1.Parameters.AddWithValue("?", CStr(drLEFT(HHI, 70)))
         co1.Parameters.AddWithValue("?", CStr(drLEFT(번호, 40)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(F전화필터(FpS.Cells(행, foo.pos("번호2", True, True)).Text), 30)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(F전화필터(FpS.Cells(행, foo.pos("전화번호2", True, True)).Text), 14)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(F사업번호필터(FpS.Cells(행, foo.pos("사업번호", True, True)).Text), 14)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, foo.pos("상호", True, True)).Text, "", ""), 40)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, foo.pos("대표", True, True)).Text, "", ""), 40)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, foo.pos("담당", True, True)).Text, "", ""), 7)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, foo.pos("주소1", True, True)).Text, "", ""), 150)))
-        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, foo.pos("업태", True, True)).Text, "", ""), 40)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(F전화필터(FpS.Cells(행, m주그리드.pos("번호2", True, True)).Text), 30)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(F전화필터(FpS.Cells(행, m주그리드.pos("전화번호2", True, True)).Text), 14)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(F사업번호필터(FpS.Cells(행, m주그리드.pos("사업번호", True, True)).Text), 14)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, m주그리드.pos("상호", True, True)).Text, "", ""), 40)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, m주그리드.pos("대표", True, True)).Text, "", ""), 40)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, m주그리드.pos("담당", True, True)).Text, "", ""), 7)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, m주그리드.pos("주소1", True, True)).Text, "", ""), 150)))
+        co1.Parameters.AddWithValue("?", CStr(drLEFT(STRT(FpS.Cells(행, m주그리드.pos("업태", True, True)).Text, "", ""), 40)))
         Try
             co1.ExecuteNonQuery()
             ' The parameters are cleared so that the identity query runs with none.
@@ -394,11 +394,11 @@ Partial Public Class DeskDownLoad
             Dim vSNO As Integer
             vSNO = co1.ExecuteScalar
 
-            FpS.Cells(행, foo.pos("방문no", True, True)).Value = vSNO
-            FpS.Cells(행, foo.pos("방문no", True, True)).BackColor = Color.White
-            FpS.Cells(행, foo.pos("방문no", True, True)).ForeColor = Color.Blue
+            FpS.Cells(행, m주그리드.pos("방문no", True, True)).Value = vSNO
+            FpS.Cells(행, m주그리드.pos("방문no", True, True)).BackColor = Color.White
+            FpS.Cells(행, m주그리드.pos("방문no", True, True)).ForeColor = Color.Blue
             ' Sorting on D_com_NO lets Find match 거래처번호. This sort stays in effect after fpd
-            ' returns, until fpb sets D_TELNO again.
+            ' returns, until Fp_CellClick sets D_TELNO again.
             fml.Sort = "D_com_NO"
             Dim index As Integer
             index = fml.Find(거래처번호)
@@ -420,14 +420,14 @@ Partial Public Class DeskDownLoad
 
 #Region "FpRun"
     ''' <summary>
-    ''' Runs fpc on the active row with 안내표시 and 강제검색 both True, so a short phone number or a
+    ''' Runs F상호검색 on the active row with 안내표시 and 강제검색 both True, so a short phone number or a
     ''' failed SAUPCHK does not stop the search.
     ''' </summary>
-    Private Sub fpe(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt상호검색.Click
+    Private Sub bt상호검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt상호검색.Click
 
         Dim _rowcount As Integer = Me.FpS.ActiveRowIndex
 
-        Call fpc(_rowcount, True, True)
+        Call F상호검색(_rowcount, True, True)
 
     End Sub
 #End Region
