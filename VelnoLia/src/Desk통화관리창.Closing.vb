@@ -76,8 +76,8 @@ Partial Public Class Desk통화관리창
 
 
         ' The string is built in a fixed order: Height, Width, Top and Left, then jfm, then
-        ' one segment for each option. Keeping this order is what makes the comparison with jfq
-        ' (the string j폼로드 read under jfr) meaningful.
+        ' one segment for each option. Keeping this order is what makes the comparison with j화면설정값
+        ' (the string j폼로드 read under j화면설정키) meaningful.
         Dim sNewCfg As String
         sNewCfg = ""
         sNewCfg += drSTR(Me.Height, 4)
@@ -95,8 +95,8 @@ Partial Public Class Desk통화관리창
 
         ' For example, moving the window changes the Top or Left segment, so the strings differ
         ' and cfg stores the new one. An unchanged layout skips the write.
-        If jfq <> sNewCfg Then
-            cfg(jfr, sNewCfg)
+        If j화면설정값 <> sNewCfg Then
+            cfg(j화면설정키, sNewCfg)
         End If
     End Sub
 

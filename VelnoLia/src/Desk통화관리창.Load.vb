@@ -42,45 +42,45 @@ Partial Public Class Desk통화관리창
         End If
 
 
-        jfq = cfgRead(jfr, jfs, "")
-        ' A blank stored value is replaced by the default string jfs, so the fixed-offset parsing
+        j화면설정값 = cfgRead(j화면설정키, j화면설정기본값, "")
+        ' A blank stored value is replaced by the default string j화면설정기본값, so the fixed-offset parsing
         ' below always has text to read.
-        If jfq.Trim = "" Then
-            jfq = jfs
+        If j화면설정값.Trim = "" Then
+            j화면설정값 = j화면설정기본값
         End If
 
 
         ' The settings string is fixed-width: height at offset 1 (4 chars), width at 5 (4), X at 9
         ' (5) and Y at 14 (5).
-        Dim nX = drVAL(SUBS(jfq, 9, 5), True)
-        Dim nY = drVAL(SUBS(jfq, 14, 5), True)
-        Dim nW = drVAL(SUBS(jfq, 5, 4), True)
-        Dim nH = drVAL(SUBS(jfq, 1, 4), True)
+        Dim nX = drVAL(SUBS(j화면설정값, 9, 5), True)
+        Dim nY = drVAL(SUBS(j화면설정값, 14, 5), True)
+        Dim nW = drVAL(SUBS(j화면설정값, 5, 4), True)
+        Dim nH = drVAL(SUBS(j화면설정값, 1, 4), True)
         Call F폼조정_독립(Me, nX, nY, nW, nH, False)
 
 
         ' Everything from offset 19 onward is the option block. Its first five characters go to
         ' jfm, and single flag characters follow at offsets 6 to 10.
-        jfp = SUBS(jfq, 19, 10000000)
+        j옵션설정 = SUBS(j화면설정값, 19, 10000000)
 
         Call j소리환경로드()
 
-        jfm = SUBS(jfp, 1, 5).Trim
+        jfm = SUBS(j옵션설정, 1, 5).Trim
 
-        ck자동.Checked = BooIF(SUBS(jfp, 6, 1) = ENV(161), True, False)
-        ctm통화시간시분만표시.Checked = BooIF(SUBS(jfp, 7, 1) = ENV(167), True, False)
-        ctm전화받을때검색.Checked = BooIF(SUBS(jfp, 8, 1) = ENV(173), True, False)
+        ck자동.Checked = BooIF(SUBS(j옵션설정, 6, 1) = ENV(161), True, False)
+        ctm통화시간시분만표시.Checked = BooIF(SUBS(j옵션설정, 7, 1) = ENV(167), True, False)
+        ctm전화받을때검색.Checked = BooIF(SUBS(j옵션설정, 8, 1) = ENV(173), True, False)
         ' Unlike the other flags, this box is checked when the stored character differs from the
         ' ENV value. The same state then drives TopMost.
-        ctm창고정.Checked = BooIF(SUBS(jfp, 9, 1) <> ENV(179), True, False)
-        ctm프로그램실행시자동실행.Checked = BooIF(SUBS(jfp, 10, 1) = ENV(185), True, False)
+        ctm창고정.Checked = BooIF(SUBS(j옵션설정, 9, 1) <> ENV(179), True, False)
+        ctm프로그램실행시자동실행.Checked = BooIF(SUBS(j옵션설정, 10, 1) = ENV(185), True, False)
         Me.TopMost = ctm창고정.Checked
 
-        jin()
+        j이벤트연결()
 
         ' Each row is button, extension code, caption, command name, number and an empty string.
         ' The loop below splits the columns into parallel arrays indexed by row.
-        jfu = {
+        j내선목록 = {
             {bt200, "200", "받는전화경로", "내선전화", 5, ""},
             {bt201, "201", "내선전화3", "내선전화3", 87, ""},
             {bt202, "202", "내선전화4", "내선전화4", 41, ""},
@@ -112,27 +112,27 @@ Partial Public Class Desk통화관리창
             {bt244, "244", "말하기", "MIC", 6, ""},
             {bt245, "245", "말하기취소", "MICOFF", 41, ""}}
 
-        jfv = New Button(jfu.GetUpperBound(0)) {}
+        j라인버튼 = New Button(j내선목록.GetUpperBound(0)) {}
         ' Every parallel array is sized to the row count so that a single index jff addresses the
         ' same button in all of them.
-        ReDim jgc(jfv.Length - 1), jgd(jfv.Length - 1), jfw(jfv.Length - 1)
+        ReDim j색변경시각(j라인버튼.Length - 1), j라인색(j라인버튼.Length - 1), j라인대상번호(j라인버튼.Length - 1)
 
-        ReDim jfy(jfv.Length - 1), jfx(jfv.Length - 1), jfz(jfv.Length - 1), jga(jfv.Length - 1), jgb(jfv.Length - 1)
+        ReDim j라인별건수(j라인버튼.Length - 1), j라인코드(j라인버튼.Length - 1), j라인별내선번호(j라인버튼.Length - 1), j라인별이름(j라인버튼.Length - 1), j라인별비고(j라인버튼.Length - 1)
 
-        For jff = 0 To jfu.GetUpperBound(0)
-            jfv(jff) = jfu(jff, 0)
-            jfz(jff) = jfu(jff, 1)
-            jfv(jff).Text = jfu(jff, 2)
-            jfw(jff) = jfu(jff, 2)
-            jga(jff) = jfu(jff, 3)
+        For jff = 0 To j내선목록.GetUpperBound(0)
+            j라인버튼(jff) = j내선목록(jff, 0)
+            j라인별내선번호(jff) = j내선목록(jff, 1)
+            j라인버튼(jff).Text = j내선목록(jff, 2)
+            j라인대상번호(jff) = j내선목록(jff, 2)
+            j라인별이름(jff) = j내선목록(jff, 3)
 
-            jgb(jff) = jfu(jff, 5)
+            j라인별비고(jff) = j내선목록(jff, 5)
 
-            jfx(jff) = jfu(jff, 4)
+            j라인코드(jff) = j내선목록(jff, 4)
             ' Per-button counters start at zero, text at empty and timestamps at load time.
-            jfy(jff) = 0
-            jgd(jff) = ""
-            jgc(jff) = Now()
+            j라인별건수(jff) = 0
+            j라인색(jff) = ""
+            j색변경시각(jff) = Now()
         Next
 
         jgg = {bt200, bt201, bt202, bt203, bt204, bt205, bt206, bt207, bt208, bt209, bt212, bt213,
@@ -169,7 +169,7 @@ Partial Public Class Desk통화관리창
 
     End Sub
 
-    Private Sub jin()
+    Private Sub j이벤트연결()
         AddHandler AxLGUBaseOpenApi1.SendNetworkErrorEvent, AddressOf j네트워크오류
         AddHandler AxLGUBaseOpenApi1.SendEtcEvent, AddressOf 전화바구니_SendEtcEvent
         AddHandler AxLGUBaseOpenApi1.SendLoginResultEvent, AddressOf j로그인결과
@@ -214,11 +214,11 @@ Partial Public Class Desk통화관리창
             nPhoneNumber = "내선"
 
             ' The first three characters after TELNUMBER: form the extension code. jhf is that
-            ' code's row in jfz, which makes jfw(jhf) the matching button caption.
+            ' code's row in j라인별내선번호, which makes j라인대상번호(jhf) the matching button caption.
             jhc = drLEFT(L(1), 3)
             jhd = nLiner
-            jhf = Array.IndexOf(jfz, jhc)
-            jhb = If(jhf > -1, jfw(jhf), "")
+            jhf = Array.IndexOf(j라인별내선번호, jhc)
+            jhb = If(jhf > -1, j라인대상번호(jhf), "")
 
 
             ' Membership in jgk or jgl decides the label and which one of the three flags jgs, jgt

@@ -5,42 +5,42 @@ Partial Public Class Desk통화관리창
     Inherits System.Windows.Forms.Form
 
     Dim jft As String
-    Dim jfu As Object(,)                '내선 목록: 버튼, 내선번호, 아이디 ...
-    Dim jfp, jfq As String              '화면 설정값, 그중 19번째 문자부터
-    Dim jfy As Integer()                '라인별 건수
-    Dim jfz As String()                 '라인별 내선번호
+    Dim j내선목록 As Object(,)                '내선 목록: 버튼, 내선번호, 아이디 ...
+    Dim j옵션설정, j화면설정값 As String              '화면 설정값, 그중 19번째 문자부터
+    Dim j라인별건수 As Integer()                '라인별 건수
+    Dim j라인별내선번호 As String()                 '라인별 내선번호
     Dim jfh, jhv As Integer
     Dim jhc, jid, jie As String
     Dim jge, jhy, jhz, jia, jib, jic As DataTable
     Dim jfl, jgs, jgt, jgu As Boolean
     Dim jfm, jfo, jgw, jgz, jhb, jhd As String
-    Dim jfr As String = "통화관리창"    '화면 설정키 (jfq)
-    Dim jfs As String = ""              '화면 설정 기본값
-    Dim jga, jgb As String()            '라인별 이름, 비고 (jfu 3, 5열)
+    Dim j화면설정키 As String = "통화관리창"    '화면 설정키 (j화면설정값)
+    Dim j화면설정기본값 As String = ""              '화면 설정 기본값
+    Dim j라인별이름, j라인별비고 As String()            '라인별 이름, 비고 (j내선목록 3, 5열)
     Dim jgg, jgh As Button()
     Dim jgk, jgl As String()            '상태 코드 목록
     Dim jha, jhf As Integer
     Dim jhw As System.Threading.Thread
     ''' <summary>
-    ''' The arrays jfv, jfw, jfx, jgc and jgd are indexed in parallel by line n: jfv holds the
-    ''' line's button, jfw the number written as the call's target, jfx the code compared with
-    ''' cfg영업고정코드, jgc the moment the button last took a new colour, and jgd that colour as a
+    ''' The arrays j라인버튼, j라인대상번호, j라인코드, j색변경시각 and j라인색 are indexed in parallel by line n: j라인버튼 holds the
+    ''' line's button, j라인대상번호 the number written as the call's target, j라인코드 the code compared with
+    ''' cfg영업고정코드, j색변경시각 the moment the button last took a new colour, and j라인색 that colour as a
     ''' string.
     ''' </summary>
-    Dim jfv As Button()
-    Dim jfw As String()
-    Dim jfx As Integer()
-    Dim jgc As Date()
-    Dim jgd As String()
+    Dim j라인버튼 As Button()
+    Dim j라인대상번호 As String()
+    Dim j라인코드 As Integer()
+    Dim j색변경시각 As Date()
+    Dim j라인색 As String()
     Dim jgi As Button()
     Dim jgv As Boolean
     Dim jgx As String
     ''' <summary>
-    ''' jhs is the ringing colour and jht the connected (UP) colour; a change away from either of
+    ''' j울림색 is the ringing colour and j연결색 the connected (UP) colour; a change away from either of
     ''' them is what triggers a call log.
     ''' </summary>
-    Dim jhs As Color
-    Dim jht As Color
+    Dim j울림색 As Color
+    Dim j연결색 As Color
 
     ''' <summary>
     ''' On login the parser runs once with an empty string before any real status list arrives; the
@@ -184,21 +184,21 @@ Partial Public Class Desk통화관리창
 
 
     Private Sub F이전순간색깔따라즉시로그기록(ByVal n As Integer, ByVal b수동 As Boolean)
-        ' Only lines whose jfx code equals cfg영업고정코드 are written; any other line still sets
+        ' Only lines whose j라인코드 code equals cfg영업고정코드 are written; any other line still sets
         ' xHas통화시간방금기록됨, so the call counts as handled without a row.
-        If cfg영업고정코드 = jfx(n) Then
-            DebugToFile("ix진행중의방향(ix) = " & n & "기록되어야함 cfg영업고정코드=" & cfg영업고정코드 & " ix진행중의방향(ix)=" & jfx(n), False)
+        If cfg영업고정코드 = j라인코드(n) Then
+            DebugToFile("ix진행중의방향(ix) = " & n & "기록되어야함 cfg영업고정코드=" & cfg영업고정코드 & " ix진행중의방향(ix)=" & j라인코드(n), False)
         Else
             DebugToFile("ix진행중의방향(ix)이 영업은 아닌뎅..아마도 특수화일것이다... 실 로그기록은 일어나지 않는다", False)
             xHas통화시간방금기록됨 = True
             Exit Sub
         End If
-        Dim s대상전화번호 As String = jfw(n)
-        Dim str시각 As String = SUBS(jfv(n).Name, 3, 10000000)
-        ' The duration runs from jgc(n), when the line entered its previous colour, to now, and
+        Dim s대상전화번호 As String = j라인대상번호(n)
+        Dim str시각 As String = SUBS(j라인버튼(n).Name, 3, 10000000)
+        ' The duration runs from j색변경시각(n), when the line entered its previous colour, to now, and
         ' the Integer conversion rounds: 3.4 s becomes 3 and is skipped, while 3.6 s becomes 4 and
         ' is recorded.
-        Dim td전화끊은시각 As TimeSpan = Now.Subtract(jgc(n))
+        Dim td전화끊은시각 As TimeSpan = Now.Subtract(j색변경시각(n))
         Dim 끊음통화시간 As Integer = td전화끊은시각.TotalSeconds
         If 끊음통화시간 <= 3 Or tb수신전화번호.Text.Trim.Length = 0 Then
             DebugToFile("너무짧거나..수신전화번호가 없는 전화... 여기로 찍혔을리가 만은데...아떤 넘이 쑈를 했군...몇초간 했나? " & 끊음통화시간, False)
@@ -240,7 +240,7 @@ Partial Public Class Desk통화관리창
         cmdDB.Parameters.Add("@TIOamtcash", OleDb.OleDbType.Decimal).Value = 끊음통화시간
         cmdDB.Parameters.Add("@TIOamtcard", OleDb.OleDbType.Decimal).Value = 0 + 0
 
-        cmdDB.Parameters.Add("@TIOcode", OleDb.OleDbType.Integer).Value = jfx(n)
+        cmdDB.Parameters.Add("@TIOcode", OleDb.OleDbType.Integer).Value = j라인코드(n)
         cmdDB.Parameters.Add("@TIOetc", OleDb.OleDbType.Integer).Value = 0
         cmdDB.Parameters.Add("@gubun", OleDb.OleDbType.Decimal).Value = 0
 
@@ -269,63 +269,63 @@ Partial Public Class Desk통화관리창
 
     Private Sub F전화번호파싱(ByVal p As String)
         ' Each comma-separated entry is matched to a button by comparing its first three
-        ' characters with SUBS(jfv(n).Name, 3, 3); nCnt marks which buttons matched at least one
+        ' characters with SUBS(j라인버튼(n).Name, 3, 3); nCnt marks which buttons matched at least one
         ' entry.
         Dim ar As String() = drSPLIT(p, ",", 20, 1000)
         Dim s앞3글자 As String
         Dim nCnt As Decimal()
         Dim ss As String = ""
-        ReDim nCnt(jfv.Length - 1)
+        ReDim nCnt(j라인버튼.Length - 1)
         AFILL(nCnt, 0D)
         For ix As Integer = 0 To ar.Length - 1
             s앞3글자 = drLEFT(ar(ix), 3)
-            For n As Integer = 0 To jfv.Length - 1
-                If s앞3글자 = SUBS(jfv(n).Name, 3, 3) Then
+            For n As Integer = 0 To j라인버튼.Length - 1
+                If s앞3글자 = SUBS(j라인버튼(n).Name, 3, 3) Then
                     nCnt(n) = 1
                     ' The keywords are tested as substrings in the order RINGING, UP, DOWN, so the
                     ' first hit decides; DOWN turns green instead of purple when the line's number
                     ' equals jgx, and any other entry turns red.
                     If drAT("RINGING", ar(ix), False) > 0 Then
-                        jfv(n).BackColor = jhs
-                        jfv(n).ForeColor = Color.White
+                        j라인버튼(n).BackColor = j울림색
+                        j라인버튼(n).ForeColor = Color.White
                     ElseIf drAT("UP", ar(ix), False) > 0 Then
-                        jfv(n).BackColor = jht
-                        jfv(n).ForeColor = Color.White
+                        j라인버튼(n).BackColor = j연결색
+                        j라인버튼(n).ForeColor = Color.White
                     ElseIf drAT("DOWN", ar(ix), False) > 0 Then
-                        jfv(n).BackColor = Color.Purple
-                        jfv(n).ForeColor = Color.White
-                        If jfw(n) = jgx Then jfv(n).BackColor = Color.Green
+                        j라인버튼(n).BackColor = Color.Purple
+                        j라인버튼(n).ForeColor = Color.White
+                        If j라인대상번호(n) = jgx Then j라인버튼(n).BackColor = Color.Green
 
                     Else
-                        jfv(n).BackColor = Color.Red
-                        jfv(n).ForeColor = Color.White
+                        j라인버튼(n).BackColor = Color.Red
+                        j라인버튼(n).ForeColor = Color.White
                     End If
                 End If
                 ' This check runs for every button on every entry. A non-red change is stored in
-                ' jgd and jgc, and if the previous colour was ringing or UP the finished call is
+                ' j라인색 and j색변경시각, and if the previous colour was ringing or UP the finished call is
                 ' logged first. Red leaves both untouched, so a later colour is compared with the
                 ' colour before red. Example: UP at 10:00:00 and then DOWN at 10:00:07 log 7
                 ' seconds with b수동 False.
-                If jgd(n) <> jfv(n).BackColor.ToString Then ' 상태가 변경되었으면
-                    If jfv(n).BackColor.ToString <> Color.Red.ToString Then
-                        If jgd(n) = jhs.ToString Or jgd(n) = jht.ToString Then '겉으로 보기에는 서로 다른색으로 변했지만.
-                            F이전순간색깔따라즉시로그기록(n, jgd(n) = jhs.ToString)
+                If j라인색(n) <> j라인버튼(n).BackColor.ToString Then ' 상태가 변경되었으면
+                    If j라인버튼(n).BackColor.ToString <> Color.Red.ToString Then
+                        If j라인색(n) = j울림색.ToString Or j라인색(n) = j연결색.ToString Then '겉으로 보기에는 서로 다른색으로 변했지만.
+                            F이전순간색깔따라즉시로그기록(n, j라인색(n) = j울림색.ToString)
                         End If
-                        jgc(n) = Now()
-                        jgd(n) = jfv(n).BackColor.ToString
+                        j색변경시각(n) = Now()
+                        j라인색(n) = j라인버튼(n).BackColor.ToString
                     End If
 
                 End If
             Next
         Next
 
-        For ix As Integer = 0 To jfv.Length - 1
-            ' Buttons that no entry matched go back to system colours while jgd keeps the old
+        For ix As Integer = 0 To j라인버튼.Length - 1
+            ' Buttons that no entry matched go back to system colours while j라인색 keeps the old
             ' colour, so the next parse that has any entry sees a change, and a line that had been
             ' ringing or UP is logged then.
             If nCnt(ix) = 0 Then '대상 전화번호에 준비라인이 하나도 없을때 즉 다른 대상번화는 활발한데. 우리 번호만 리스트에 빠진경우
-                jfv(ix).BackColor = SystemColors.Control
-                jfv(ix).ForeColor = SystemColors.ControlText
+                j라인버튼(ix).BackColor = SystemColors.Control
+                j라인버튼(ix).ForeColor = SystemColors.ControlText
             End If
         Next
 
@@ -333,12 +333,12 @@ Partial Public Class Desk통화관리창
             ' The buttons in jgi are dimmed to silver on every parse.
             jgi(nx).ForeColor = Color.Silver
         Next
-        For n As Integer = 0 To jfw.Length - 1
+        For n As Integer = 0 To j라인대상번호.Length - 1
             '변신! here comes the 'health style changer'?!!
-            If FSCAN(n메인로고폼.Fp, "검사" & jfw(n), True, 0) > -1 Or _
-             FSCAN(n메인로고폼.Fp, "DDD" & jfw(n), True, 0) > -1 And Now.Hour <= 12 Or _
-            FSCAN(n메인로고폼.Fp, "MMM" & jfw(n), True, 0) > -1 And Now.Hour >= 13 Then
-                jfv(n).ForeColor = Color.LightGray
+            If FSCAN(n메인로고폼.Fp, "검사" & j라인대상번호(n), True, 0) > -1 Or _
+             FSCAN(n메인로고폼.Fp, "DDD" & j라인대상번호(n), True, 0) > -1 And Now.Hour <= 12 Or _
+            FSCAN(n메인로고폼.Fp, "MMM" & j라인대상번호(n), True, 0) > -1 And Now.Hour >= 13 Then
+                j라인버튼(n).ForeColor = Color.LightGray
             End If
             ' The total button turns black when n메인로고폼.dt1 shows today's date and red otherwise,
             ' and the total display is refreshed after the loop.

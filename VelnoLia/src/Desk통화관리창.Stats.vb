@@ -16,7 +16,7 @@ Partial Public Class Desk통화관리창
     ''' F독립폼관리, while a timer and the date picker drive the statistics refresh. F통계체크 queries the
     ''' local call log for the date in dt1 and the host database for staff totals, board posts,
     ''' notices, the training schedule and hotfix versions, storing the results in fields such as
-    ''' jie, jhv, jfy, jic, jhy, jhz, jia and jid. F직게상태표시 then draws those fields onto buttons and
+    ''' jie, jhv, j라인별건수, jic, jhy, jhz, jia and jid. F직게상태표시 then draws those fields onto buttons and
     ''' status bar panels, and the StatusBar1 panel click also reads jhz, so both depend on a
     ''' refresh having filled them first. Most data handlers return at once when ed3.xDESINT111 is
     ''' False. Trainee mode and the state log are saved through svWrite, and the scraping menu
@@ -69,7 +69,7 @@ Partial Public Class Desk통화관리창
         Try
             ' Builds one tab-separated record: title, day label, clock, then
             ' text,colour,visibility triples for the two department buttons, text,visibility for
-            ' the in-call label, and a text,fore,back entry per jfv button.
+            ' the in-call label, and a text,fore,back entry per j라인버튼 button.
             Dim zSTR = ""
             zSTR += Text + vbTab
             zSTR += xDeskQNA_lb당일 + vbTab
@@ -78,8 +78,8 @@ Partial Public Class Desk통화관리창
             zSTR += bt영업부.Text + "," + ColorToString(bt영업부.BackColor) + "," + bt영업부.Visible.ToString + vbTab
             zSTR += lb통화중.Text + "," + lb통화중.Visible.ToString + vbTab
 
-            For i = 0 To jfv.Length - 1
-                zSTR += jfv(i).Text + "," + ColorToString(jfv(i).ForeColor) + "," + ColorToString(jfv(i).BackColor) + vbTab
+            For i = 0 To j라인버튼.Length - 1
+                zSTR += j라인버튼(i).Text + "," + ColorToString(j라인버튼(i).ForeColor) + "," + ColorToString(j라인버튼(i).BackColor) + vbTab
             Next
 
             ' Saved under the key 로그; any exception is shown in a message box rather than
@@ -188,15 +188,15 @@ Partial Public Class Desk통화관리창
             jge = New DataTable
             a.Fill(jge)
 
-            ' jfy and jhv are reset so each refresh counts from zero; jhv counts records whose
-            ' 작업코드 appears in jfx, and jfy(i) counts those matching jfx(i).
-            arrIntFILL(jfy, 0)
+            ' j라인별건수 and jhv are reset so each refresh counts from zero; jhv counts records whose
+            ' 작업코드 appears in j라인코드, and j라인별건수(i) counts those matching j라인코드(i).
+            arrIntFILL(j라인별건수, 0)
             jhv = 0
             For jff = 0 To jge.Rows.Count - 1
                 임시 += jge.Rows(jff)("통화시간")
-                jfh = Array.IndexOf(jfx, (jge.Rows(jff)("작업코드")))
+                jfh = Array.IndexOf(j라인코드, (jge.Rows(jff)("작업코드")))
                 If jfh > -1 Then
-                    jfy(jfh) = jfy(jfh) + 1 : jhv += 1
+                    j라인별건수(jfh) = j라인별건수(jfh) + 1 : jhv += 1
                 End If
             Next
             시간 = Int(임시 / 3600) : 임시 -= 시간 * 3600
@@ -312,15 +312,15 @@ Partial Public Class Desk통화관리창
             내부객체.Close()
         End Try
         Dim DCDC As Integer
-        For DCDC = 0 To jfv.Length - 1
+        For DCDC = 0 To j라인버튼.Length - 1
 
-            ' The jfv button whose jfw entry equals the saved filter turns green, and the others
+            ' The j라인버튼 button whose j라인대상번호 entry equals the saved filter turns green, and the others
             ' reset to default colours; the green branch leaves the fore colour as it was.
-            If jfw(DCDC) = jgx Then
-                jfv(DCDC).BackColor = Color.Green
+            If j라인대상번호(DCDC) = jgx Then
+                j라인버튼(DCDC).BackColor = Color.Green
             Else
-                jfv(DCDC).BackColor = SystemColors.Control
-                jfv(DCDC).ForeColor = SystemColors.ControlText
+                j라인버튼(DCDC).BackColor = SystemColors.Control
+                j라인버튼(DCDC).ForeColor = SystemColors.ControlText
             End If
         Next
         ' Passes the original sender and arguments on to F저장일자표시출력.
@@ -331,9 +331,9 @@ Partial Public Class Desk통화관리창
         Dim DCDC As Integer
         Dim 찾기 As Integer
         Dim Localcn As OleDbConnection
-        ' Finds the last row of jfu whose column 2 equals xID; with no match 찾기 stays 0.
-        For DCDC = 0 To UBound(jfu)
-            If jfu(DCDC, 2) = xID Then 찾기 = DCDC
+        ' Finds the last row of j내선목록 whose column 2 equals xID; with no match 찾기 stays 0.
+        For DCDC = 0 To UBound(j내선목록)
+            If j내선목록(DCDC, 2) = xID Then 찾기 = DCDC
         Next
         Localcn = New OleDbConnection(ConnStr)
         Localcn.Open()
