@@ -107,7 +107,7 @@ Partial Public Class Desk교육관리
     ''' <summary>
     ''' Copies the active grid row into the input controls and sets 현재교육번호 and p거래처코드. Save and
     ''' delete use these two values to find the record. Cells are looked up by header name through
-    ''' hjd.pos, so they do not depend on column order.
+    ''' m_열위치.pos, so they do not depend on column order.
     ''' </summary>
     Private Sub 그리드Click()
         If util.CheckPassword3 = False Then Exit Sub
@@ -117,8 +117,8 @@ Partial Public Class Desk교육관리
 
         row = fpS.ActiveRowIndex
 
-        현재교육번호 = fpS.Cells(row, hjd.pos("교육번호", True, True)).Text
-        Dim 교육신청일 As String = fpS.Cells(row, hjd.pos("교육신청일", True, True)).Text
+        현재교육번호 = fpS.Cells(row, m_열위치.pos("교육번호", True, True)).Text
+        Dim 교육신청일 As String = fpS.Cells(row, m_열위치.pos("교육신청일", True, True)).Text
         ' The application date is matched against the first 10 characters of each combo item. If
         ' nothing matches, the combo keeps its previous selection.
         For i = 0 to cb교육신청일.Items.Count-1
@@ -127,30 +127,30 @@ Partial Public Class Desk교육관리
                 Exit For
             End If
         Next
-        dt접수.Value = util.CTOD(fpS.Cells(row, hjd.pos("접수일", True, True)).Text)
-        tb상태.Text = fpS.Cells(row, hjd.pos("상태", True, True)).Text
-        tb교통편.Text = fpS.Cells(row, hjd.pos("교통편", True, True)).Text
-        tb성명1.Text = fpS.Cells(row, hjd.pos("성명1", True, True)).Text
-        tb휴대폰1.Text = fpS.Cells(row, hjd.pos("휴대폰1", True, True)).Text
-        tb이메일1.Text = fpS.Cells(row, hjd.pos("이메일1", True, True)).Text
-        tb생년월1.Text = fpS.Cells(row, hjd.pos("생년월일1", True, True)).Text
-        tb성명2.Text = fpS.Cells(row, hjd.pos("성명2", True, True)).Text
-        tb휴대폰2.Text = fpS.Cells(row, hjd.pos("휴대폰2", True, True)).Text
-        tb이메일2.Text = fpS.Cells(row, hjd.pos("이메일2", True, True)).Text
-        tb생년월2.Text = fpS.Cells(row, hjd.pos("생년월일2", True, True)).Text
-        tb거래처.Text = fpS.Cells(row, hjd.pos("거래처", True, True)).Text
-        tb사업자번호.Text = fpS.Cells(row, hjd.pos("사업자번호", True, True)).Text
-        tb입금액.Text = fpS.Cells(row, hjd.pos("입금액", True, True)).Text
-        tb입금자.Text = fpS.Cells(row, hjd.pos("입금자", True, True)).Text
+        dt접수.Value = util.CTOD(fpS.Cells(row, m_열위치.pos("접수일", True, True)).Text)
+        tb상태.Text = fpS.Cells(row, m_열위치.pos("상태", True, True)).Text
+        tb교통편.Text = fpS.Cells(row, m_열위치.pos("교통편", True, True)).Text
+        tb성명1.Text = fpS.Cells(row, m_열위치.pos("성명1", True, True)).Text
+        tb휴대폰1.Text = fpS.Cells(row, m_열위치.pos("휴대폰1", True, True)).Text
+        tb이메일1.Text = fpS.Cells(row, m_열위치.pos("이메일1", True, True)).Text
+        tb생년월1.Text = fpS.Cells(row, m_열위치.pos("생년월일1", True, True)).Text
+        tb성명2.Text = fpS.Cells(row, m_열위치.pos("성명2", True, True)).Text
+        tb휴대폰2.Text = fpS.Cells(row, m_열위치.pos("휴대폰2", True, True)).Text
+        tb이메일2.Text = fpS.Cells(row, m_열위치.pos("이메일2", True, True)).Text
+        tb생년월2.Text = fpS.Cells(row, m_열위치.pos("생년월일2", True, True)).Text
+        tb거래처.Text = fpS.Cells(row, m_열위치.pos("거래처", True, True)).Text
+        tb사업자번호.Text = fpS.Cells(row, m_열위치.pos("사업자번호", True, True)).Text
+        tb입금액.Text = fpS.Cells(row, m_열위치.pos("입금액", True, True)).Text
+        tb입금자.Text = fpS.Cells(row, m_열위치.pos("입금자", True, True)).Text
         ' The check boxes are true only for the exact texts "완료" (payment, invoice) or "발급"
         ' (certificate). Any other text, including an empty cell, leaves them unchecked.
-        ck입금완료.Checked = util.BooIF(fpS.Cells(row, hjd.pos("입금완료", True, True)).Text = "완료",True,False)
-        ck계산서완료.Checked = util.BooIF(fpS.Cells(row, hjd.pos("계산서완료", True, True)).Text = "완료",True,False)
-        ck교육이수증.Checked = util.BooIF(fpS.Cells(row, hjd.pos("교육이수증", True, True)).Text = "발급",True,False)
-        tb비고.Text = fpS.Cells(row, hjd.pos("비고", True, True)).Text
+        ck입금완료.Checked = util.BooIF(fpS.Cells(row, m_열위치.pos("입금완료", True, True)).Text = "완료",True,False)
+        ck계산서완료.Checked = util.BooIF(fpS.Cells(row, m_열위치.pos("계산서완료", True, True)).Text = "완료",True,False)
+        ck교육이수증.Checked = util.BooIF(fpS.Cells(row, m_열위치.pos("교육이수증", True, True)).Text = "발급",True,False)
+        tb비고.Text = fpS.Cells(row, m_열위치.pos("비고", True, True)).Text
         ' The company code comes from the grid row, so an update keeps the row's code unless a new
         ' company search replaces it.
-        p거래처코드 = util.drVAL(fpS.Cells(row, hjd.pos("거래처코드", True, True)).Text, True)
+        p거래처코드 = util.drVAL(fpS.Cells(row, m_열위치.pos("거래처코드", True, True)).Text, True)
         lb거래처.Text = p거래처코드
     End Sub
 #End Region
@@ -289,7 +289,7 @@ Partial Public Class Desk교육관리
             MsgBox(ex.Message)
         End Try
 
-        hjj(cnx,"",util.drLEFT(cb교육일정.Text,10))
+        F교육목록조회(cnx,"",util.drLEFT(cb교육일정.Text,10))
 
         Show교육일정(cnx)
 
@@ -417,7 +417,7 @@ Partial Public Class Desk교육관리
             MsgBox(ex.Message)
         End Try
 
-        hjj(cnx,"",util.drLEFT(cb교육일정.Text,10))
+        F교육목록조회(cnx,"",util.drLEFT(cb교육일정.Text,10))
         Show교육일정(cnx)
 
 
@@ -460,7 +460,7 @@ Partial Public Class Desk교육관리
         Dim cnx As OleDbConnection
         cnx = New OleDbConnection(config.HostConnStr)
         cnx.Open()
-        hjj(cnx,"",util.drLEFT(dt검색.Text,10))
+        F교육목록조회(cnx,"",util.drLEFT(dt검색.Text,10))
 
         cnx.Close()
     End Sub

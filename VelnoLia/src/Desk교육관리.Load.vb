@@ -2,27 +2,27 @@ Partial Public Class Desk교육관리
     Inherits System.Windows.Forms.Form
 
     '
-    Dim hiw As String
+    Dim m_화면설정기본값 As String
     ''' <summary>
-    ''' hix is the config key under which hjf stores the window and column layout, and from which
-    ''' hji reads it back.
+    ''' m_화면설정키 is the config key under which Desk교육관리_FormClosing stores the window and column layout, and from which
+    ''' F화면배치복원 reads it back.
     ''' </summary>
-    Dim hix As String
+    Dim m_화면설정키 As String
     ''' <summary>
-    ''' Holds the layout string read in hji; hjf compares against it so that an unchanged layout is
+    ''' Holds the layout string read in F화면배치복원; Desk교육관리_FormClosing compares against it so that an unchanged layout is
     ''' not written again.
     ''' </summary>
-    Dim hiy As String
+    Dim m_화면설정값 As String
     ''' <summary>
     ''' Holds only the column-width part of the layout string, from character 19 on, with three
     ''' characters per column.
     ''' </summary>
-    Dim hiz As String
+    Dim m_열너비설정 As String
     '
     '
     '
     '
-    Private Sub hjf(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Desk교육관리_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Restores the window first so that the Height, Width, Top and Left saved below are the
         ' normal bounds and not those of a maximized or minimized window.
         Me.WindowState = FormWindowState.Normal
@@ -30,7 +30,7 @@ Partial Public Class Desk교육관리
         '
         sz &= drSTR(Me.Height, 4)              '1~4
         ' The layout string has fixed fields: height in characters 1–4, width in 5–8, top in 9–13,
-        ' left in 14–18, then the column widths; hji reads it back at the same offsets.
+        ' left in 14–18, then the column widths; F화면배치복원 reads it back at the same offsets.
         sz &= drSTR(Me.Width, 4)               '5~4
         sz &= drSTR(Me.Top, 5)                '9~5
         sz &= drSTR(Me.Left, 5)               '14~5
@@ -38,11 +38,11 @@ Partial Public Class Desk교육관리
             sz &= drSTR(Me.fpS.Columns(i).Width, 3) '19 ~ 3
         Next
         '
-        If hiy <> sz Then cfg(hix, sz)
+        If m_화면설정값 <> sz Then cfg(m_화면설정키, sz)
         cfg("문자발송기본문", tb문자발송.Text)
         '
         Dim rx As Integer
-        ' bt저장 acts as the unsaved-changes flag; hjj disables it after every load, so a form that
+        ' bt저장 acts as the unsaved-changes flag; F교육목록조회 disables it after every load, so a form that
         ' has only been browsed closes without asking.
         If bt저장.Enabled Then
             Dim msgRET As MsgBoxResult
@@ -66,13 +66,13 @@ Partial Public Class Desk교육관리
         End If
     End Sub
     '
-    Private Sub hjg(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Desk교육관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
-        ' The order matters: hjh builds the grid columns before hji applies the stored widths to
+        ' The order matters: F그리드정의 builds the grid columns before F화면배치복원 applies the stored widths to
         ' those columns.
         Me.Text = p교육장소 & " 교육관리"
-        hjh()
-        hji()
+        F그리드정의()
+        F화면배치복원()
         '
         dt검색.MinDate = CTOD(util.drSTR(svSTARTYEAR, 4) & "년01월01일")
         dt접수.Value = x가상시계
@@ -88,8 +88,8 @@ Partial Public Class Desk교육관리
         cn.Open()
         Show교육일정(cn) '일정콤보설정
         ' The first load passes the first 10 characters of the selected schedule as s일정, so it
-        ' takes hjj's second branch; if the combo is empty, it falls back to the date search.
-        hjj(cn, "", UTIL.drLEFT(cb교육일정.Text, 10))
+        ' takes F교육목록조회's second branch; if the combo is empty, it falls back to the date search.
+        F교육목록조회(cn, "", UTIL.drLEFT(cb교육일정.Text, 10))
         cn.Close()
 
         '거래처입력으로 넘어온경우 거래처 찾아 세팅
@@ -101,15 +101,15 @@ Partial Public Class Desk교육관리
             lb거래처.Text = p거래처코드
         End If
         cb기초회계.SelectedIndex = 0
-        ' hjb becomes True only after every load step above has finished.
-        hjb = True
+        ' m_로드완료 becomes True only after every load step above has finished.
+        m_로드완료 = True
 
     End Sub
     '
-    Private Sub hjh()
-        hjd = New fp유틸(fp)
+    Private Sub F그리드정의()
+        m_열위치 = New fp유틸(fp)
         '
-        hjd.spFIELD = New String(,) _
+        m_열위치.spFIELD = New String(,) _
              {{"선택", "", ""}, _
               {"교육구분", "", ""}, _
               {"거래처코드", "", ""}, _
@@ -136,11 +136,11 @@ Partial Public Class Desk교육관리
               {"연락처", "", ""}, _
               {"담당자", "", ""}}
         ' Adds a "전체입금" column that goes with "입금확인"; it is the only column unlocked below.
-        hjd.spEXTEND = New String(,) { _
+        m_열위치.spEXTEND = New String(,) { _
         {"입금확인", "전체입금"}}
 
         'FP 속성부여
-        hjd.fp정의(False, True)
+        m_열위치.fp정의(False, True)
 
         'CheckBox 선택, 전체선택
         Dim t As New FarPoint.Win.Spread.CellType.CheckBoxCellType
@@ -152,7 +152,7 @@ Partial Public Class Desk교육관리
         fpS.Columns(0).CellType = t
         fpS.ColumnHeader.Cells(0, 0).Text = "★"
 
-        fpS.Columns(hjd.pos("전체입금", True, True)).Locked = False
+        fpS.Columns(m_열위치.pos("전체입금", True, True)).Locked = False
 
         ' With Protect on and every cell locked by default, no grid cell can be edited except
         ' those in the "전체입금" column unlocked above.
@@ -176,28 +176,28 @@ Partial Public Class Desk교육관리
 
 
         ' Hides the "사업자번호" column.
-        fpS.Columns(hjd.pos("사업자번호", True, True)).Visible = False
+        fpS.Columns(m_열위치.pos("사업자번호", True, True)).Visible = False
 
     End Sub
     '
-    Private Sub hji()
-        ' If the saved layout is blank, the layout string in hiw is used instead.
-        hiy = cfgRead(hix, hiw, "")
-        If hiy.Trim = "" Then hiy = hiw
+    Private Sub F화면배치복원()
+        ' If the saved layout is blank, the layout string in m_화면설정기본값 is used instead.
+        m_화면설정값 = cfgRead(m_화면설정키, m_화면설정기본값, "")
+        If m_화면설정값.Trim = "" Then m_화면설정값 = m_화면설정기본값
 
         ' The stored fields are passed in the order top (9–13), left (14–18), width (5–8), height
         ' (1–4).
         Call F폼조정_독립(Me _
-                 , drVAL(SUBS(hiy, 9, 5), True) _
-                 , drVAL(SUBS(hiy, 14, 5), True) _
-                 , drVAL(SUBS(hiy, 5, 4), True) _
-                 , drVAL(SUBS(hiy, 1, 4), True) _
+                 , drVAL(SUBS(m_화면설정값, 9, 5), True) _
+                 , drVAL(SUBS(m_화면설정값, 14, 5), True) _
+                 , drVAL(SUBS(m_화면설정값, 5, 4), True) _
+                 , drVAL(SUBS(m_화면설정값, 1, 4), True) _
                  , False)
 
-        hiz = SUBS(hiy, 19, 10000000)
-        ' A stored layout without column widths takes its widths from hiw, even when the window
+        m_열너비설정 = SUBS(m_화면설정값, 19, 10000000)
+        ' A stored layout without column widths takes its widths from m_화면설정기본값, even when the window
         ' size came from the stored value.
-        If hiz.Trim.Length = 0 Then hiz = SUBS(hiw, 19, 10000000)
+        If m_열너비설정.Trim.Length = 0 Then m_열너비설정 = SUBS(m_화면설정기본값, 19, 10000000)
 
 
         Dim w As Integer
@@ -205,14 +205,14 @@ Partial Public Class Desk교육관리
         For i As Integer = 0 To fpS.Columns.Count - 1
             ' Column i reads characters i*3+1 to i*3+3; for example, column 2 reads characters
             ' 7–9, and a stored "085" gives a width of 85.
-            w = drVAL(SUBS(hiz, i * 3 + 1, 3), True)
+            w = drVAL(SUBS(m_열너비설정, i * 3 + 1, 3), True)
             ' A width of zero or less becomes 30, so no column is left collapsed.
             fpS.Columns(i).Width = IIf(w <= 0, 30, w)
         Next
         '
     End Sub
     '
-    Private Sub hjj(ByVal cn As OleDb.OleDbConnection _
+    Private Sub F교육목록조회(ByVal cn As OleDb.OleDbConnection _
                       , Optional ByVal s검색 As String = "" _
                       , Optional ByVal s일정 As String = "")
         Me.Cursor = Cursors.WaitCursor
@@ -251,56 +251,56 @@ Partial Public Class Desk교육관리
 
         For i As Integer = 0 To t.Rows.Count - 1
             With t.Rows(i)
-                fpS.Cells(i, hjd.pos("관리코드", True, True)).Text = .Item("관리코드")
-                fpS.Cells(i, hjd.pos("거래처코드", True, True)).Text = NullToStr(.Item("거래처코드"))
-                fpS.Cells(i, hjd.pos("사업자번호", True, True)).Text = NullToStr(.Item("사업자번호"))
-                fpS.Cells(i, hjd.pos("거래처", True, True)).Text = NullToStr(.Item("거래처"))
-                fpS.Cells(i, hjd.pos("접수일자", True, True)).Text = NullToStr(.Item("접수일자"))
-                fpS.Cells(i, hjd.pos("접수시간", True, True)).Text = NullToStr(.Item("접수시각"))
-                fpS.Cells(i, hjd.pos("회계하드", True, True)).Text = NullToStr(.Item("회계하드"))
-                fpS.Cells(i, hjd.pos("입금확인", True, True)).Text = NullToStr(.Item("입금확인"))
-                fpS.Cells(i, hjd.pos("담당자", True, True)).Text = NullToStr(.Item("담당자"))
-                fpS.Cells(i, hjd.pos("연락처", True, True)).Text = NullToStr(.Item("연락처"))
-                fpS.Cells(i, hjd.pos("접수자ID", True, True)).Text = NullToStr(.Item("접수자ID"))
-                fpS.Cells(i, hjd.pos("이월액", True, True)).Text = NullToStr(.Item("이월액"))
-                fpS.Cells(i, hjd.pos("교육구분", True, True)).Text = NullToStr(.Item("교육구분"))
-                fpS.Cells(i, hjd.pos("교육일정", True, True)).Text = NullToStr(.Item("교육일정"))
-                fpS.Cells(i, hjd.pos("인터넷", True, True)).Text = NullToStr(.Item("인터넷"))
-                fpS.Cells(i, hjd.pos("빔프로젝터", True, True)).Text = NullToStr(.Item("빔프로젝터"))
-                fpS.Cells(i, hjd.pos("LAN선", True, True)).Text = NullToStr(.Item("LAN선"))
-                fpS.Cells(i, hjd.pos("전원선", True, True)).Text = NullToStr(.Item("전원선"))
+                fpS.Cells(i, m_열위치.pos("관리코드", True, True)).Text = .Item("관리코드")
+                fpS.Cells(i, m_열위치.pos("거래처코드", True, True)).Text = NullToStr(.Item("거래처코드"))
+                fpS.Cells(i, m_열위치.pos("사업자번호", True, True)).Text = NullToStr(.Item("사업자번호"))
+                fpS.Cells(i, m_열위치.pos("거래처", True, True)).Text = NullToStr(.Item("거래처"))
+                fpS.Cells(i, m_열위치.pos("접수일자", True, True)).Text = NullToStr(.Item("접수일자"))
+                fpS.Cells(i, m_열위치.pos("접수시간", True, True)).Text = NullToStr(.Item("접수시각"))
+                fpS.Cells(i, m_열위치.pos("회계하드", True, True)).Text = NullToStr(.Item("회계하드"))
+                fpS.Cells(i, m_열위치.pos("입금확인", True, True)).Text = NullToStr(.Item("입금확인"))
+                fpS.Cells(i, m_열위치.pos("담당자", True, True)).Text = NullToStr(.Item("담당자"))
+                fpS.Cells(i, m_열위치.pos("연락처", True, True)).Text = NullToStr(.Item("연락처"))
+                fpS.Cells(i, m_열위치.pos("접수자ID", True, True)).Text = NullToStr(.Item("접수자ID"))
+                fpS.Cells(i, m_열위치.pos("이월액", True, True)).Text = NullToStr(.Item("이월액"))
+                fpS.Cells(i, m_열위치.pos("교육구분", True, True)).Text = NullToStr(.Item("교육구분"))
+                fpS.Cells(i, m_열위치.pos("교육일정", True, True)).Text = NullToStr(.Item("교육일정"))
+                fpS.Cells(i, m_열위치.pos("인터넷", True, True)).Text = NullToStr(.Item("인터넷"))
+                fpS.Cells(i, m_열위치.pos("빔프로젝터", True, True)).Text = NullToStr(.Item("빔프로젝터"))
+                fpS.Cells(i, m_열위치.pos("LAN선", True, True)).Text = NullToStr(.Item("LAN선"))
+                fpS.Cells(i, m_열위치.pos("전원선", True, True)).Text = NullToStr(.Item("전원선"))
                 ' PCdata holds one flag per character: character 1 is 거래명세서, 2 is 세금계산서 and 3 is
                 ' 기초회계; for example, "101" marks the first and third with "*".
                 ss = NullToStr(.Item("PCdata"))
 
-                fpS.Cells(i, hjd.pos("거래명세서", True, True)).Text = StrIF(SUBS(ss, 1, 1) = "1", "*", "")
-                fpS.Cells(i, hjd.pos("세금계산서", True, True)).Text = StrIF(SUBS(ss, 2, 1) = "1", "*", "")
-                fpS.Cells(i, hjd.pos("기초회계", True, True)).Text = StrIF(SUBS(ss, 3, 1) = "1", "*", "")
-                fpS.Cells(i, hjd.pos("총 교육인원", True, True)).Text = NullToStr(.Item("교육인원"))
-                fpS.Cells(i, hjd.pos("하드사용인원", True, True)).Text = NullToStr(.Item("하드인원"))
-                fpS.Cells(i, hjd.pos("입금액", True, True)).Text = NullToNum(.Item("입금액"))
-                fpS.Cells(i, hjd.pos("관리번호", True, True)).Text = CStr(.Item("관리번호"))
+                fpS.Cells(i, m_열위치.pos("거래명세서", True, True)).Text = StrIF(SUBS(ss, 1, 1) = "1", "*", "")
+                fpS.Cells(i, m_열위치.pos("세금계산서", True, True)).Text = StrIF(SUBS(ss, 2, 1) = "1", "*", "")
+                fpS.Cells(i, m_열위치.pos("기초회계", True, True)).Text = StrIF(SUBS(ss, 3, 1) = "1", "*", "")
+                fpS.Cells(i, m_열위치.pos("총 교육인원", True, True)).Text = NullToStr(.Item("교육인원"))
+                fpS.Cells(i, m_열위치.pos("하드사용인원", True, True)).Text = NullToStr(.Item("하드인원"))
+                fpS.Cells(i, m_열위치.pos("입금액", True, True)).Text = NullToNum(.Item("입금액"))
+                fpS.Cells(i, m_열위치.pos("관리번호", True, True)).Text = CStr(.Item("관리번호"))
 
             End With
             '입금확인여부가 "입금확인완료"이면 글씨색깔을 회색으로 표시
-            If fpS.Cells(i, hjd.pos("입금확인", True, True)).Text = "입금확인완료" Then fpS.Rows(i).ForeColor = Color.Silver
+            If fpS.Cells(i, m_열위치.pos("입금확인", True, True)).Text = "입금확인완료" Then fpS.Rows(i).ForeColor = Color.Silver
 
             ' An empty payment status is shown in orange.
-            If fpS.Cells(i, hjd.pos("입금확인", True, True)).Text.Trim.Length = 0 Then
-                fpS.Cells(i, hjd.pos("입금확인", True, True)).BackColor = Color.Orange
-                fpS.Cells(i, hjd.pos("입금확인", True, True)).ForeColor = Color.White
+            If fpS.Cells(i, m_열위치.pos("입금확인", True, True)).Text.Trim.Length = 0 Then
+                fpS.Cells(i, m_열위치.pos("입금확인", True, True)).BackColor = Color.Orange
+                fpS.Cells(i, m_열위치.pos("입금확인", True, True)).ForeColor = Color.White
             End If
             ' An empty amount turns the status cell blue; this check runs after the orange one, so
             ' a row with both fields empty ends up blue.
-            If fpS.Cells(i, hjd.pos("입금액", True, True)).Text.Trim.Length = 0 Then
-                fpS.Cells(i, hjd.pos("입금확인", True, True)).BackColor = Color.Blue
-                fpS.Cells(i, hjd.pos("입금확인", True, True)).ForeColor = Color.White
+            If fpS.Cells(i, m_열위치.pos("입금액", True, True)).Text.Trim.Length = 0 Then
+                fpS.Cells(i, m_열위치.pos("입금확인", True, True)).BackColor = Color.Blue
+                fpS.Cells(i, m_열위치.pos("입금확인", True, True)).ForeColor = Color.White
             End If
         Next
         '
         bt추가.Enabled = True
         ' Every load returns the form to browse mode: search on, input group off and save off,
-        ' which also stops hjf from asking to save.
+        ' which also stops Desk교육관리_FormClosing from asking to save.
         bt수정.Enabled = True
         bt삭제.Enabled = True
         gb검색.Enabled = True
@@ -313,17 +313,17 @@ Partial Public Class Desk교육관리
 
     End Sub
     '
-    Private Sub hjk(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색.Click
+    Private Sub bt검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색.Click
         Dim cn As New OleDb.OleDbConnection(HostConnStr)
         cn.Open()
-        ' Searching by the trimmed text box value always takes hjj's first branch; an empty box
+        ' Searching by the trimmed text box value always takes F교육목록조회's first branch; an empty box
         ' falls through to the date search, since the schedule argument is left empty.
-        hjj(cn, tb검색.Text.Trim)
+        F교육목록조회(cn, tb검색.Text.Trim)
         cn.Close()
     End Sub
-    Private Sub hjl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
+    Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' Key value 13 is Enter, so pressing Enter in the search box runs the same search as the
         ' button.
-        If e.KeyValue = 13 Then hjk(sender, e)
+        If e.KeyValue = 13 Then bt검색_Click(sender, e)
     End Sub
 End Class

@@ -22,11 +22,11 @@ Partial Public Class Desk교육관리
     ''' Gate for the session combo handler: while this is False, changing the selection reloads
     ''' nothing.
     ''' </summary>
-    Private hjb As Boolean
+    Private m_로드완료 As Boolean
     ''' <summary>
-    ''' The SMS handler finds each named grid column's index through hjd.pos.
+    ''' The SMS handler finds each named grid column's index through m_열위치.pos.
     ''' </summary>
-    Private hjd As fp유틸
+    Private m_열위치 As fp유틸
 
     Friend WithEvents fpS As FarPoint.Win.Spread.SheetView
     Friend WithEvents tb비고 As System.Windows.Forms.TextBox
@@ -85,7 +85,7 @@ Partial Public Class Desk교육관리
             cb교육일정.SelectedIndex = dalteVel
             cb교육신청일.SelectedIndex = dalteVel
             ' The counts are refreshed here directly, because the selection handler above does
-            ' nothing while hjb is False.
+            ' nothing while m_로드완료 is False.
             Show참가인원(conn)
         End If
     End Sub
@@ -132,16 +132,16 @@ Partial Public Class Desk교육관리
 
     Private Sub cb교육일정_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb교육일정.SelectedIndexChanged
         Dim conn As OleDbConnection
-        If hjb = False Then Exit Sub
+        If m_로드완료 = False Then Exit Sub
         If cb교육일정.Items.Count = 0 Then Exit Sub
 
         Cursor = Cursors.WaitCursor
 
-        ' Each selection change opens its own host connection. hjj and the count refresh share it,
+        ' Each selection change opens its own host connection. F교육목록조회 and the count refresh share it,
         ' and it is closed before the cursor is restored.
         conn = New OleDbConnection(HostConnStr)
         conn.Open()
-        hjj(conn, "", drLEFT(cb교육일정.Text, 10))
+        F교육목록조회(conn, "", drLEFT(cb교육일정.Text, 10))
         Show참가인원(conn)
         conn.Close()
 
@@ -149,7 +149,7 @@ Partial Public Class Desk교육관리
     End Sub
 
     Private Sub bt교육일_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt교육일.Click, bt신청인원.Click
-        ' Both buttons rerun the selection handler, so they are also ignored while hjb is False.
+        ' Both buttons rerun the selection handler, so they are also ignored while m_로드완료 is False.
         Call Me.cb교육일정_SelectedIndexChanged(sender, New System.EventArgs)
     End Sub
 
@@ -185,11 +185,11 @@ Partial Public Class Desk교육관리
         For i = 0 To fpS.RowCount - 1
             ' Column 0 is the row's selection checkbox.
             If fpS.Cells(i, 0).Value = True Then
-                code = fpS.Cells(i, hjd.pos("거래처코드", True, True)).Text
-                Dim str소속 As String = fpS.Cells(i, hjd.pos("소속", True, True)).Text
-                Dim str휴대폰1 As String = fpS.Cells(i, hjd.pos("휴대폰1", True, True)).Text
-                Dim str휴대폰2 As String = fpS.Cells(i, hjd.pos("휴대폰2", True, True)).Text
-                transno = Val(fpS.Cells(i, hjd.pos("전표번호", True, True)).Text)
+                code = fpS.Cells(i, m_열위치.pos("거래처코드", True, True)).Text
+                Dim str소속 As String = fpS.Cells(i, m_열위치.pos("소속", True, True)).Text
+                Dim str휴대폰1 As String = fpS.Cells(i, m_열위치.pos("휴대폰1", True, True)).Text
+                Dim str휴대폰2 As String = fpS.Cells(i, m_열위치.pos("휴대폰2", True, True)).Text
+                transno = Val(fpS.Cells(i, m_열위치.pos("전표번호", True, True)).Text)
 
                 ' Rows without a 거래처코드 are skipped even when they are checked.
                 If code <> "" Then
