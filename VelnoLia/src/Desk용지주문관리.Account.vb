@@ -10,7 +10,7 @@ Partial Public Class Desk용지주문관리
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Set to True just before ibz runs from the 맞춤제작 button.
+    ''' Set to True just before F목록새로고침 runs from the 맞춤제작 button.
     ''' </summary>
     Private is맞춤제작 As Boolean
     ''' <summary>
@@ -101,9 +101,9 @@ Partial Public Class Desk용지주문관리
 
     Private Sub bt맞춤제작_Click(sender As Object, e As EventArgs) Handles bt맞춤제작.Click
         Dim CN As New System.Data.OleDb.OleDbConnection(config.HostConnStr) : CN.Open()
-        ' The flag is set before ibz so that ibz sees it during this call.
+        ' The flag is set before F목록새로고침 so that F목록새로고침 sees it during this call.
         is맞춤제작 = True
-        ibz(CN, -5)
+        F목록새로고침(CN, -5)
         CN.Close()
     End Sub
 

@@ -13,7 +13,7 @@ Partial Public Class Desk용지주문관리
     ''' lists. The method sets the buttons and lb안내 from what it finds. It can leave early after a
     ''' FAX split update, or when ibd.is처리제외여부 is set; only the full path ends with iek().
     ''' </summary>
-    Private Sub iem(cn1 As OleDbConnection, cn2 As OleDbConnection, iz구분Row1 As Integer, iz구분Row2 As Integer)
+    Private Sub FAI시트표시(cn1 As OleDbConnection, cn2 As OleDbConnection, iz구분Row1 As Integer, iz구분Row2 As Integer)
 
         ' The buttons are put back to their default, mostly disabled state before any parsing, so
         ' an early exit never leaves a previous order's button state enabled.
@@ -32,11 +32,11 @@ Partial Public Class Desk용지주문관리
         Dim bY As Boolean = True
         Dim s거래처, s내용, sW, s담당 As String
 
-        ' The left-column order name comes from the selected fpS row; ibq.pos finds the column by
+        ' The left-column order name comes from the selected fpS row; m_목록열위치.pos finds the column by
         ' its header text.
-        str약어 = fpS.Cells(iz구분Row1, ibq.pos("약어", True, True)).Text
+        str약어 = fpS.Cells(iz구분Row1, m_목록열위치.pos("약어", True, True)).Text
         '
-        s거래처 = fpS.Cells(iz구분Row1, ibq.pos("거래처", True, True)).Text
+        s거래처 = fpS.Cells(iz구분Row1, m_목록열위치.pos("거래처", True, True)).Text
 
         ' s거래처 is kept only when it is exactly 10 characters once "상호:" is removed.
         ' "상호:1234567890" (13 chars) is kept, and a blank or odd-length value becomes "". This
@@ -47,7 +47,7 @@ Partial Public Class Desk용지주문관리
 
 
         ' Resetting to 10 rows matches the fixed row layout 0–9 used below.
-        iac = "" : fpAIS.RowCount = 10 '초기화
+        m_계좌텍스트 = "" : fpAIS.RowCount = 10 '초기화
 
         ' The left border on column 3 visually separates the parsed order half from the customer
         ' half.
@@ -229,8 +229,8 @@ Partial Public Class Desk용지주문관리
         s2Z = "" : str주문구분 = ""
         ' The five lists are parallel and share one index per recognised item: code, n4Z, count,
         ' unit price and amount. n2Z is only declared, so it starts at zero.
-        ibe = New List(Of String) : ibf = New List(Of Integer) : ibg = New List(Of Integer)
-        ibh = New List(Of Integer) : ibi = New List(Of Integer)
+        ibe = New List(Of String) : m_순번목록 = New List(Of Integer) : ibg = New List(Of Integer)
+        ibh = New List(Of Integer) : m_금액목록 = New List(Of Integer)
 
         '- - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - -
         For i = 0 To ST.Length - 1
@@ -324,7 +324,7 @@ Partial Public Class Desk용지주문관리
                     str주문구분 = str주문구분 + s2Z + ","
                 End If
 
-                ibe.Add(s2Z) : ibf.Add(n4Z) : ibg.Add(n3) : ibh.Add(n5단가) : ibi.Add(n5금액)
+                ibe.Add(s2Z) : m_순번목록.Add(n4Z) : ibg.Add(n3) : ibh.Add(n5단가) : m_금액목록.Add(n5금액)
 
             End If
         Next i
@@ -333,7 +333,7 @@ Partial Public Class Desk용지주문관리
         If str주문구분 = "" Then
             bY = False
             str주문구분 = "A1"
-            ibe.Add(str주문구분) : ibf.Add(1200) : ibg.Add(1) : ibh.Add(45000) : ibi.Add(495)
+            ibe.Add(str주문구분) : m_순번목록.Add(1200) : ibg.Add(1) : ibh.Add(45000) : m_금액목록.Add(495)
             n2Z = 30 : d = 1
         End If
 
@@ -428,7 +428,7 @@ Partial Public Class Desk용지주문관리
             sW = util.drLEFT(s내용, s내용.Length - 3)
 
             ' Unless iap is "양측", the operator may edit the split number. An answer of two or more
-            ' characters rewrites 내용고객 of order iae, calls icp(cn1) and exits with the grid half
+            ' characters rewrites 내용고객 of order m_작업번호, calls icp(cn1) and exits with the grid half
             ' filled. A cancelled InputBox returns "" and falls back to the original three
             ' characters.
             If iap <> "양측" Then
@@ -439,7 +439,7 @@ Partial Public Class Desk용지주문관리
                     '--------------------------------------------------------------
                     cm.CommandText = "UPDATE 전체주문 SET " & _
                                     "내용고객=?" & _
-                                    " WHERE SERIAL=" & iae
+                                    " WHERE SERIAL=" & m_작업번호
                     cm.Parameters.AddWithValue("?", util.STRT(ian, ST2(2), sW & "☆FAX=" & str주문구분))
                     cm.ExecuteNonQuery()
                     icp(cn1)

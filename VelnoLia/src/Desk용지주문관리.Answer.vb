@@ -32,7 +32,7 @@ Partial Public Class Desk용지주문관리
     ''' Job id of the inquiry being answered, read from the grid; after a memo insert it holds the
     ''' new MsnMemo identity.
     ''' </summary>
-    Private iae As Integer
+    Private m_작업번호 As Integer
     Private iaf As Integer
     Private iag As Integer
     Private iah As String
@@ -54,7 +54,7 @@ Partial Public Class Desk용지주문관리
     ''' Column locator: pos maps a column name to its index in fpS, so code keeps working if grid
     ''' columns move.
     ''' </summary>
-    Private ibq As fp유틸
+    Private m_목록열위치 As fp유틸
 
     Friend WithEvents cb자주사용 As System.Windows.Forms.ComboBox
     Friend WithEvents tb답변자 As System.Windows.Forms.TextBox
@@ -91,9 +91,9 @@ Partial Public Class Desk용지주문관리
         Call Expr_Set(mCn)
         ' The job id comes from the grid, not from a field, so it always matches the row the user
         ' picked.
-        iae = fpS.Cells(n, ibq.pos("fld", True, True)).Value
+        m_작업번호 = fpS.Cells(n, m_목록열위치.pos("fld", True, True)).Value
         ' dbid is bound as a parameter while the integer job id is joined into the SQL text.
-        Dim Cmd = "SELECT Coop,답변자 FROM MsnDB WHERE dbid=? And Jobid=" & iae
+        Dim Cmd = "SELECT Coop,답변자 FROM MsnDB WHERE dbid=? And Jobid=" & m_작업번호
         Dim dA As New OleDbDataAdapter(Cmd, mCn)
         dA.SelectCommand.Parameters.AddWithValue("@dbid", ibc)
         Dim dT As New DataTable
@@ -129,16 +129,16 @@ Partial Public Class Desk용지주문관리
             Dim mCmd = mCn.CreateCommand
             ' Stores the new answerer in 답변자p before any answer exists, so the claim is visible to
             ' others at once.
-            mCmd.CommandText = "Update MsnDB Set 답변자p=? Where JobId=" & iae
+            mCmd.CommandText = "Update MsnDB Set 답변자p=? Where JobId=" & m_작업번호
             mCmd.Parameters.AddWithValue("@답변자", iar)
             mCmd.ExecuteNonQuery()
 
             ' Marks the grid row locally as done in blue without reloading, so the screen changes
             ' at once.
-            fpS.Cells(n, ibq.pos("상태", True, True)).Text = "완료"
-            fpS.Cells(n, ibq.pos("상태", True, True)).BackColor = Color.Blue
-            fpS.Cells(n, ibq.pos("상태", True, True)).ForeColor = Color.White
-            fpS.Cells(n, ibq.pos("답변자", True, True)).Text = iar
+            fpS.Cells(n, m_목록열위치.pos("상태", True, True)).Text = "완료"
+            fpS.Cells(n, m_목록열위치.pos("상태", True, True)).BackColor = Color.Blue
+            fpS.Cells(n, m_목록열위치.pos("상태", True, True)).ForeColor = Color.White
+            fpS.Cells(n, m_목록열위치.pos("답변자", True, True)).Text = iar
             Dr1 = Nothing
         End If
         tb질문.ReadOnly = True
@@ -154,7 +154,7 @@ Partial Public Class Desk용지주문관리
         tb답변.Focus()
     End Sub
     ''' <summary>
-    ''' Replaces the answer box with a fixed template and writes it to MsnDB.답변 for job iae. It does
+    ''' Replaces the answer box with a fixed template and writes it to MsnDB.답변 for job m_작업번호. It does
     ''' nothing if the answer grid is empty or the answer box is read-only.
     ''' </summary>
     Private Sub Answer_Save(ByVal mCn As OleDbConnection, ByVal aLast As Boolean)
@@ -179,7 +179,7 @@ Partial Public Class Desk용지주문관리
 
         tb답변.Text = iao
         Dim mCmd = mCn.CreateCommand
-        mCmd.CommandText = "update MsnDB set 답변=? where JobId=" & iae
+        mCmd.CommandText = "update MsnDB set 답변=? where JobId=" & m_작업번호
         mCmd.Parameters.AddWithValue("@답변", iao)
         mCmd.ExecuteNonQuery()
         ' The event-style overload opens its own connection, so a second connection is in use
@@ -271,15 +271,15 @@ Partial Public Class Desk용지주문관리
 
         Try
             ' Answer mode sets status 100 and stamps the write time from StrGetDate in the SQL
-            ' text; memo mode inserts a memo and reads its identity into iae.
+            ' text; memo mode inserts a memo and reads its identity into m_작업번호.
             If hyz = False Then
-                mCmd.CommandText = "UPDATE MsnDB SET 답변자=?,답변=?,Coop=?,상태=100,COMPANYNAME=?,DBCOOP=?,답변작성시간=" + StrGetDate + " WHERE Jobid=" & iae
+                mCmd.CommandText = "UPDATE MsnDB SET 답변자=?,답변=?,Coop=?,상태=100,COMPANYNAME=?,DBCOOP=?,답변작성시간=" + StrGetDate + " WHERE Jobid=" & m_작업번호
                 mCmd.ExecuteNonQuery() '업무메세지내역에 답변달기
             Else
                 mCmd.CommandText = "insert into MsnMemo(Msn_ID,작성자,내용,작성시간) values (?,?,?," + StrGetDate + ")"
                 mCmd.ExecuteNonQuery()
                 mCmd.CommandText = "SELECT @@IDENTITY"
-                iae = CInt(mCmd.ExecuteScalar())
+                m_작업번호 = CInt(mCmd.ExecuteScalar())
             End If
         Catch E
 
@@ -326,7 +326,7 @@ Partial Public Class Desk용지주문관리
         End If
         '------------------------------------------------------------------
         '마지막으로 전체 업데이트후
-        ibz(mCn, -1)
+        F목록새로고침(mCn, -1)
 
         ' Auto-refresh comes back on only where its box is visible, which s_ModeSet allows only
         ' when aRead is False.
@@ -345,7 +345,7 @@ Partial Public Class Desk용지주문관리
         hzr = True
         Dim mCn As New OleDbConnection(HostConnStr)
         mCn.Open()
-        Call ibz(mCn, -1)
+        Call F목록새로고침(mCn, -1)
         mCn.Close()
         ' Parsed as (menu unchecked) And visible: with the "manual after refresh" menu checked,
         ' auto-refresh stays off.
@@ -402,7 +402,7 @@ Partial Public Class Desk용지주문관리
         ' The copy becomes the baseline for the next poll, even when nothing changed.
         hzx = hzy.Copy
         If SameFlag Then
-            Call ibz(mCn, -1)
+            Call F목록새로고침(mCn, -1)
         End If
         mCn.Close()
     End Sub
@@ -455,7 +455,7 @@ Partial Public Class Desk용지주문관리
         If hzo = False Then Exit Sub
         Dim mCn As New OleDbConnection(HostConnStr)
         mCn.Open()
-        Call ibz(mCn, -1)
+        Call F목록새로고침(mCn, -1)
         mCn.Close()
 
     End Sub

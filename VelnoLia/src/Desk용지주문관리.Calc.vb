@@ -5,9 +5,9 @@ Partial Public Class Desk용지주문관리
 
   ''' <summary>
   ''' Returns True when the deposit was already matched or has just been posted, and False when a
-  ''' check or prompt stops it, leaving the reason in ibl. Every Return path closes cn first.
+  ''' check or prompt stops it, leaving the reason in m_입금매칭결과. Every Return path closes cn first.
   ''' </summary>
-  Private Function iew(ByVal conn As OleDbConnection) As Boolean
+  Private Function F입금자동매칭(ByVal conn As OleDbConnection) As Boolean
     Dim cn As OleDbConnection
     Dim 고객코드 As Integer
     Dim 입금일 As String
@@ -34,7 +34,7 @@ Partial Public Class Desk용지주문관리
     거래처명 = read거래처정보("거래처명")
     대표명 = read거래처정보("대표")
     예금자명 = read거래처정보("예금주")
-    ' All queries here run on the local connection cn; the caller's conn is used only by ieo after
+    ' All queries here run on the local connection cn; the caller's conn is used only by F사용자정보변경 after
     ' cn is closed.
     cn = New OleDbConnection(config.ConnStr) : cn.Open()
     Try
@@ -47,7 +47,7 @@ Partial Public Class Desk용지주문관리
         da.SelectCommand.Parameters.AddWithValue("전표번호", util.drLEFT(입금일, 2) & "0000" & 입금일)
         dt = New DataTable : da.Fill(dt)
         If dt.Rows.Count > 0 Then
-          cn.Close() : ibl = "자동매칭 " & util.YEAR4(입금일) & "일자 " & ibd.dNo : Return True
+          cn.Close() : m_입금매칭결과 = "자동매칭 " & util.YEAR4(입금일) & "일자 " & ibd.dNo : Return True
         End If
       End If
       '전표 검색
@@ -74,14 +74,14 @@ Partial Public Class Desk용지주문관리
             fs = New TIOSHEET(번호, 행)
             fs.ShowDialog()
           Else
-            cn.Close() : ibl = "예금주/입금일자 불일치" : Return False
+            cn.Close() : m_입금매칭결과 = "예금주/입금일자 불일치" : Return False
           End If
         End With
       End If
       '전표
       If 거래처명 = "" Then
         If MsgBox("자동 신규등록하시겠습니까", MsgBoxStyle.YesNo, "불일치") = MsgBoxResult.No Then
-          cn.Close() : ibl = "신규거래처 등록불발" : Return False
+          cn.Close() : m_입금매칭결과 = "신규거래처 등록불발" : Return False
         End If
         고객코드 = 57482
         write거래처정보("거래처명", "신규")
@@ -116,7 +116,7 @@ Partial Public Class Desk용지주문관리
             MsgBox("등록되었습니다.", MsgBoxStyle.YesNo, 거래처명 & "-" & 예금자명)
           Else
             ' The new code found no row, so nothing is posted.
-            cn.Close() : ibl = "신규등록불발" : Return False
+            cn.Close() : m_입금매칭결과 = "신규등록불발" : Return False
           End If
         Else
           ibd.V고객코드 = dt.Rows(0).Item("거래처코드")
@@ -133,7 +133,7 @@ Partial Public Class Desk용지주문관리
             If fg.DialogResult = Windows.Forms.DialogResult.OK AndAlso fg.tb대표.Text.Trim = 대표명 Then
               '계속
             Else
-              cn.Close() : ibl = "별칭이 등록되지 않았슴" : Return False
+              cn.Close() : m_입금매칭결과 = "별칭이 등록되지 않았슴" : Return False
             End If
           End If
         End If
@@ -141,15 +141,15 @@ Partial Public Class Desk용지주문관리
         fpAIS.Cells(1, 5).Text = ibd.V고객코드
         If 거래처명 <> "" And ibd.V고객코드 = 0 Then
           MsgBox("동일 거래처가 존재하지 않습니다.", MsgBoxStyle.Information, 거래처명 & "-" & 예금자명)
-          cn.Close() : ibl = "거래처없슴. 강제로 지로분리 바람 : " & 거래처명 & "-" & 예금자명
+          cn.Close() : m_입금매칭결과 = "거래처없슴. 강제로 지로분리 바람 : " & 거래처명 & "-" & 예금자명
           Return False
         End If
         고객코드 = ibd.V고객코드
       End If
       ' These guards apply to both the new-customer and the matched-customer paths.
-      If config.cfg영업고정코드 = 0 Then cn.Close() : ibl = "영업장 코드 없슴" : Return False
-      If 입금일 = "" Then cn.Close() : ibl = "입금일자 없슴" : Return False
-      If 고객코드 = 0 Then cn.Close() : ibl = "입금자 미상" : Return False
+      If config.cfg영업고정코드 = 0 Then cn.Close() : m_입금매칭결과 = "영업장 코드 없슴" : Return False
+      If 입금일 = "" Then cn.Close() : m_입금매칭결과 = "입금일자 없슴" : Return False
+      If 고객코드 = 0 Then cn.Close() : m_입금매칭결과 = "입금자 미상" : Return False
       '전표에서 찾기 
       sql = "SELECT * FROM SA38 WHERE 전표번호=?" _
           & " AND 에스크로=" & 전표번호 _
@@ -168,7 +168,7 @@ Partial Public Class Desk용지주문관리
           MS &= String.Concat("[" & read거래처정보("거래처명"), "]") & dt.Rows(i).Item("적요") & " " & vbLf
         Next
         If MsgBox(MS & vbLf & "↑ 위 내역이 존재함" & vbLf & "그래도 입력하시겠슴", MsgBoxStyle.YesNo, "입금전표 존재 " & util.YEAR4(입금일)) = MsgBoxResult.No Then
-          cn.Close() : ibl = "전표 TS있슴.재검토 요함" : Return False
+          cn.Close() : m_입금매칭결과 = "전표 TS있슴.재검토 요함" : Return False
         End If
       End If
       '전표입력          
@@ -201,16 +201,16 @@ Partial Public Class Desk용지주문관리
       End With
       sql = "INSERT INTO " & 테이블명 & "(전표번호,일련번호,거래일자,순번,거래처코드,계정과목코드,적요내용,차변금액,대변금액,공급가액,부가세,사업장코드,발생처코드,부서코드,예산편성코드,수정사항,거래처명2,사원코드) VALUES(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
       cmd.CommandText = sql
-      ' ibj and ibk start at zero here and add up the supply amount and tax of the item rows.
-      ibj = 0 : ibk = 0
+      ' m_공급가합계 and m_세액합계 start at zero here and add up the supply amount and tax of the item rows.
+      m_공급가합계 = 0 : m_세액합계 = 0
       If 거래처명 <> "" Then
-        ' One row is written per entry of ibe, taking 순번, 차변, 대변 and 사원코드 from ibf, ibh, ibg and ibi
+        ' One row is written per entry of ibe, taking 순번, 차변, 대변 and 사원코드 from m_순번목록, ibh, ibg and m_금액목록
         ' at the same index.
         For i = 0 To ibe.Count - 1
           cmd.Parameters(0).Value = 전표번호
           행번호 += 1 : cmd.Parameters(1).Value = 행번호
           cmd.Parameters(2).Value = 입금일
-          cmd.Parameters(3).Value = ibf(i)
+          cmd.Parameters(3).Value = m_순번목록(i)
           cmd.Parameters(4).Value = 고객코드
           cmd.Parameters(5).Value = 3
           cmd.Parameters(6).Value = ibd.예금주 & " " & 입금일 & " " & ibd.입금액.ToString
@@ -220,7 +220,7 @@ Partial Public Class Desk용지주문관리
           ' and 600.
           cmd.Parameters(9).Value = ibg(i) * ibh(i)
           cmd.Parameters(10).Value = ibg(i) * ibh(i) * 0.1
-          ibj += cmd.Parameters(9).Value : ibk += cmd.Parameters(10).Value
+          m_공급가합계 += cmd.Parameters(9).Value : m_세액합계 += cmd.Parameters(10).Value
           cmd.Parameters(11).Value = config.cfg영업고정코드
           cmd.Parameters(12).Value = 0
           cmd.Parameters(13).Value = 0
@@ -228,7 +228,7 @@ Partial Public Class Desk용지주문관리
           bigo = New IL91_BIGO2 : bigo.Decoding("") : bigo.TimeStamp = util.TimeStamp()
           cmd.Parameters(15).Value = bigo.Encoding
           cmd.Parameters(16).Value = ""
-          cmd.Parameters(17).Value = ibi(i)
+          cmd.Parameters(17).Value = m_금액목록(i)
           cmd.ExecuteNonQuery()
         Next
         ' The command is reused for the closing deposit row. Only the values set here change; the
@@ -290,10 +290,10 @@ Partial Public Class Desk용지주문관리
     Finally
       cn.Close()
     End Try
-    ' ieo then runs on the caller's conn with the new voucher number and customer code.
-    ieo(conn, "SA38", 전표번호, False)
-    ieo(conn, "sa01", 고객코드, False)
-    ibl = "입금처리 " & 예금자명 & " " & util.YEAR4(입금일) & "-" & 전표번호
+    ' F사용자정보변경 then runs on the caller's conn with the new voucher number and customer code.
+    F사용자정보변경(conn, "SA38", 전표번호, False)
+    F사용자정보변경(conn, "sa01", 고객코드, False)
+    m_입금매칭결과 = "입금처리 " & 예금자명 & " " & util.YEAR4(입금일) & "-" & 전표번호
     Return True
   End Function
 End Class

@@ -103,8 +103,8 @@ Partial Public Class Desk용지주문관리
             '=강제리드
             ConnHost = New OleDbConnection(Config.HostConnStr)
             ConnHost.Open()
-            ' ica gets the fresh connection and the fixed argument -4.
-            ica(ConnHost, -4)
+            ' F주문목록읽기 gets the fresh connection and the fixed argument -4.
+            F주문목록읽기(ConnHost, -4)
             ConnHost.Close()
             Me.Focus()
         End If
@@ -142,11 +142,11 @@ Partial Public Class Desk용지주문관리
 
             For ir As Int32 = 0 To fpS.RowCount - 1 Step 1
 
-                If fpS.Cells(ir, ibq.pos("입금관리", True, True)).Text = "-" Then
+                If fpS.Cells(ir, m_목록열위치.pos("입금관리", True, True)).Text = "-" Then
 
                     ' The 매체코드 cell text serves as the 입금일자 key. For example, "1203" builds the query
                     ' "Select * From [용지주문고객] Where 입금일자=1203".
-                    i입금일자 = fpS.Cells(ir, ibq.pos("매체코드", True, True)).Text
+                    i입금일자 = fpS.Cells(ir, m_목록열위치.pos("매체코드", True, True)).Text
 
                     sSQL = "Select * From [용지주문고객] Where 입금일자=" & i입금일자
                     DataAdp = New OleDbDataAdapter(sSQL, ConnHost)
@@ -166,9 +166,9 @@ Partial Public Class Desk용지주문관리
                             ' Decoding the stored text first means every field not overwritten below
                             ' keeps its stored value in the re-encoded FWD1.
                             ibd.Decoding(iau)
-                            ibd.예금주 = fpS.Cells(ir, ibq.pos("예금주", True, True)).Text
-                            ibd.입금일자4자리DOT = fpS.Cells(ir, ibq.pos("입금일자4자리DOT", True, True)).Text
-                            ibd.입금액 = drVAL(fpS.Cells(ir, ibq.pos("입금액", True, True)).Text, True)
+                            ibd.예금주 = fpS.Cells(ir, m_목록열위치.pos("예금주", True, True)).Text
+                            ibd.입금일자4자리DOT = fpS.Cells(ir, m_목록열위치.pos("입금일자4자리DOT", True, True)).Text
+                            ibd.입금액 = drVAL(fpS.Cells(ir, m_목록열위치.pos("입금액", True, True)).Text, True)
                             .Item("FWD1") = ibd.Encoding()
                             DataAdp.Update(TitDataSet)
                         End With
@@ -195,8 +195,8 @@ Partial Public Class Desk용지주문관리
         Select Case xColumnIndex
             ' Typing in any of the three deposit columns blanks that row's 정보구분 cell and marks the
             ' grid as needing a save.
-            Case ibq.pos("예금주", True, True), ibq.pos("입금일자4자리DOT", True, True), ibq.pos("입금액", True, True)
-                fpS.Cells(xRowIndex, ibq.pos("정보구분", True, True)).Text = ""
+            Case m_목록열위치.pos("예금주", True, True), m_목록열위치.pos("입금일자4자리DOT", True, True), m_목록열위치.pos("입금액", True, True)
+                fpS.Cells(xRowIndex, m_목록열위치.pos("정보구분", True, True)).Text = ""
                 hzs = True
         End Select
     End Sub
@@ -223,7 +223,7 @@ Partial Public Class Desk용지주문관리
         Select Case hzt
             ' Only the three deposit columns get the GreenYellow editor and keep the last cursor
             ' position.
-            Case ibq.pos("예금주", True, True), ibq.pos("입금일자4자리DOT", True, True), ibq.pos("입금액", True, True)
+            Case m_목록열위치.pos("예금주", True, True), m_목록열위치.pos("입금일자4자리DOT", True, True), m_목록열위치.pos("입금액", True, True)
                 xxx = fp.EditingControl
                 xxx.BackColor = Color.GreenYellow
                 xxx.EditModeCursorPosition = FarPoint.Win.EditModeCursorPosition.LastCursorPosition '복귀
@@ -269,8 +269,8 @@ Partial Public Class Desk용지주문관리
         If s매체방향 = "[x]용" Then
             xConnOrder = New OleDbConnection(Config.HostConnStr)
             xConnOrder.Open()
-            ' When ien returns False, the connection is closed and ics is skipped.
-            fRet = ien(xConnOrder)
+            ' When F메시지등록 returns False, the connection is closed and ics is skipped.
+            fRet = F메시지등록(xConnOrder)
             If Not fRet Then
                 xConnOrder.Close()
                 Exit Sub
@@ -404,7 +404,7 @@ Partial Public Class Desk용지주문관리
                                ",③입금시 매체상호=?" &
                                ",③입금시 매체번호=?" &
                                ",④발송시 FWD1=?" &
-                               " where 순번= " & iae
+                               " where 순번= " & m_작업번호
             XCmd.Parameters.AddWithValue("@고객명", str주소1)
             XCmd.Parameters.AddWithValue("@매체상호", str주소2)
             XCmd.Parameters.AddWithValue("@매체번호", str주소3)

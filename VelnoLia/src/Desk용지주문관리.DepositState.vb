@@ -2,12 +2,12 @@ Partial Public Class Desk용지주문관리
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Indexed in step with ibe, like ibg and ibh: 순번 (ibf) and the amount (ibi) of each row.
+    ''' Indexed in step with ibe, like ibg and ibh: 순번 (m_순번목록) and the amount (m_금액목록) of each row.
     ''' </summary>
-    Private ibf As List(Of Integer)
-    Private ibi As List(Of Integer)
+    Private m_순번목록 As List(Of Integer)
+    Private m_금액목록 As List(Of Integer)
     ''' <summary>
     ''' Why the last automatic deposit match stopped, or what it matched.
     ''' </summary>
-    Private ibl As String
+    Private m_입금매칭결과 As String
 End Class

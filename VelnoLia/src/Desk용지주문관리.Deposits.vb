@@ -5,7 +5,7 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Fills the sheet with the last 14 days of rmEvent rows whose 입금 text matches the partner
     ''' pattern, colors unpaid rows whose content mentions any account fragment, and selects the
-    ''' matched row through ifj.
+    ''' matched row through F계좌조회행선택.
     ''' </summary>
     Private Sub iby(ByVal a As OleDb.OleDbConnection)
         '출고 계좌정리
@@ -102,22 +102,22 @@ Partial Public Class Desk용지주문관리
                     .ShowRow(0, targetRow, FarPoint.Win.Spread.VerticalPosition.Top)
 
                 End With
-                ifj(targetRow)
+                F계좌조회행선택(targetRow)
             End If
 
         End If
     End Sub
     Private hzb As Date
     ''' <summary>
-    ''' Stamps the reload time in hzb, resets the message state, and hides the button while ica
+    ''' Stamps the reload time in hzb, resets the message state, and hides the button while F주문목록읽기
     ''' reloads, then shows it again.
     ''' </summary>
-    Private Sub ibz(ByVal a As OleDb.OleDbConnection, Optional ByVal b As Integer = -1)
+    Private Sub F목록새로고침(ByVal a As OleDb.OleDbConnection, Optional ByVal b As Integer = -1)
         hzb = Now()
 
         OCommMsgBank.set초기화("796264")
         bt수정답하기.Visible = False
-        ica(a, b)
+        F주문목록읽기(a, b)
         bt수정답하기.Visible = True
 
 

@@ -26,11 +26,11 @@ Partial Public Class Desk용지주문관리
 
         Dim b처리제외 As Boolean
         Select Case colx
-            Case ibq.pos("제외여부", True, True) _
-                , ibq.pos("입금여부", True, True) _
-                , ibq.pos("계산서발행여부", True, True) _
-                , ibq.pos("주문승인", True, True) _
-                , ibq.pos("맞춤제작", True, True)
+            Case m_목록열위치.pos("제외여부", True, True) _
+                , m_목록열위치.pos("입금여부", True, True) _
+                , m_목록열위치.pos("계산서발행여부", True, True) _
+                , m_목록열위치.pos("주문승인", True, True) _
+                , m_목록열위치.pos("맞춤제작", True, True)
 
                 ' Nothing in this handler turns ck자동갱신 back on, so it stays off after any flag
                 ' edit.
@@ -41,13 +41,13 @@ Partial Public Class Desk용지주문관리
                 b처리제외 = fpS.Cells(rowx, colx).Value
                 Me.Cursor = Cursors.WaitCursor
 
-                iae = fpS.Cells(rowx, ibq.pos("_인덱스", True, True)).Value
+                m_작업번호 = fpS.Cells(rowx, m_목록열위치.pos("_인덱스", True, True)).Value
                 Dim Msn2Conn As OleDbConnection = New OleDbConnection(config.HostConnStr)
 
                 Dim sql As String
                 Try
                     Msn2Conn.Open()
-                    sql = "SELECT * FROM TB_ORDER_MSG WHERE idx = " & iae
+                    sql = "SELECT * FROM TB_ORDER_MSG WHERE idx = " & m_작업번호
                     Dim da As OleDbDataAdapter = New OleDbDataAdapter(sql, Msn2Conn)
                     ' The command builder writes the UPDATE that da.Update runs below; it needs
                     ' the SELECT * to bring back the table's key column.
@@ -63,18 +63,18 @@ Partial Public Class Desk용지주문관리
                     ibd.Decoding(iau)
 
                     Select Case colx
-                        Case ibq.pos("제외여부", True, True)
+                        Case m_목록열위치.pos("제외여부", True, True)
                             ibd.처리제외여부 = util.StrIF(b처리제외, "Y", "N")
                             ' 제외자 is only set for 제외여부, and it records the current user whether
                             ' the flag turns Y or N.
                             ibd.제외자 = config.xID
-                        Case ibq.pos("입금여부", True, True)
+                        Case m_목록열위치.pos("입금여부", True, True)
                             ibd.입금여부 = util.StrIF(b처리제외, "Y", "N")
-                        Case ibq.pos("계산서발행여부", True, True)
+                        Case m_목록열위치.pos("계산서발행여부", True, True)
                             ibd.계산서발행여부 = util.StrIF(b처리제외, "Y", "N")
-                        Case ibq.pos("주문승인", True, True)
+                        Case m_목록열위치.pos("주문승인", True, True)
                             ibd.용지승인여부 = util.StrIF(b처리제외, "Y", "N")
-                        Case ibq.pos("맞춤제작", True, True)
+                        Case m_목록열위치.pos("맞춤제작", True, True)
                             ibd.맞춤제작여부 = util.StrIF(b처리제외, "Y", "N")
                     End Select
 
@@ -138,7 +138,7 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Loads the active row's order message, filtered by both origin and idx, into the detail
     ''' controls and ibd. It copies amounts and flags into the matching hzw row and colours the 대한양면
-    ''' cell from mapping_tb. Finally it calls iem with both connections. The caller owns Msn2Conn
+    ''' cell from mapping_tb. Finally it calls FAI시트표시 with both connections. The caller owns Msn2Conn
     ''' and must pass it open; Conn주문접수 is opened and closed here.
     ''' </summary>
     Private Sub 상세표시(ByVal Msn2Conn As OleDbConnection)
@@ -160,13 +160,13 @@ Partial Public Class Desk용지주문관리
 
         Me.Cursor = Cursors.WaitCursor
 
-        iae = fpS.Cells(crow, ibq.pos("_인덱스", True, True)).Value
-        iam = fpS.Cells(crow, ibq.pos("업체명", True, True)).Text
+        m_작업번호 = fpS.Cells(crow, m_목록열위치.pos("_인덱스", True, True)).Value
+        iam = fpS.Cells(crow, m_목록열위치.pos("업체명", True, True)).Text
 
         MsnCmd = Msn2Conn.CreateCommand()
         ' OleDb binds ? placeholders by position, not by name, so the single AddWithValue fills
         ' origin; a Nothing ibc is sent as an empty string.
-        sql = "SELECT * FROM TB_ORDER_MSG WHERE origin=? AND idx=" & iae
+        sql = "SELECT * FROM TB_ORDER_MSG WHERE origin=? AND idx=" & m_작업번호
         da = New OleDbDataAdapter(sql, Msn2Conn)
         da.SelectCommand.Parameters.AddWithValue("@origin", If(ibc, ""))
 
@@ -209,12 +209,12 @@ Partial Public Class Desk용지주문관리
                 tb메일.Text = iaz
 
 
-                ' Scans hzw for the row whose _인덱스 equals iae and refreshes it from the database,
+                ' Scans hzw for the row whose _인덱스 equals m_작업번호 and refreshes it from the database,
                 ' stopping at the first match; with no match hzw is left as it was. Note the
                 ' renames, e.g. 계산서발행여부 goes into 계산서.
                 For jy = 0 To hzw.Rows.Count - 1
                     With hzw.Rows(jy)
-                        If iae = .Item("_인덱스") Then
+                        If m_작업번호 = .Item("_인덱스") Then
                             .Item("입금액") = dt.Rows(0).Item("입금액")
                             .Item("전체금액") = dt.Rows(0).Item("전체금액")
                             .Item("계산서") = dt.Rows(0).Item("계산서발행여부")
@@ -267,7 +267,7 @@ Partial Public Class Desk용지주문관리
                 End If
 
 
-                icb(crow, False)
+                F행갱신(crow, False)
 
             End With
         End If
@@ -296,19 +296,19 @@ Partial Public Class Desk용지주문관리
 
                 If dt매핑.Rows.Count > 0 Then
                     If util.drLEFT(CStr(dt매핑.Rows(0).Item("check_yn")), 1) = "N" Then
-                        fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.Orange
+                        fpS.Cells(crow, m_목록열위치.pos("대한양면", True, True)).BackColor = Color.Orange
                     Else
-                        fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.Red
+                        fpS.Cells(crow, m_목록열위치.pos("대한양면", True, True)).BackColor = Color.Red
                     End If
-                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).ForeColor = Color.White
+                    fpS.Cells(crow, m_목록열위치.pos("대한양면", True, True)).ForeColor = Color.White
                 Else
-                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).BackColor = Color.White
-                    fpS.Cells(crow, ibq.pos("대한양면", True, True)).ForeColor = Color.Black
+                    fpS.Cells(crow, m_목록열위치.pos("대한양면", True, True)).BackColor = Color.White
+                    fpS.Cells(crow, m_목록열위치.pos("대한양면", True, True)).ForeColor = Color.Black
                 End If
             End If
 
-            ' iem must run while Conn주문접수 is still open, since it is closed right after.
-            iem(Msn2Conn, Conn주문접수, fpS.ActiveRowIndex, fpS.ActiveColumnIndex)
+            ' FAI시트표시 must run while Conn주문접수 is still open, since it is closed right after.
+            FAI시트표시(Msn2Conn, Conn주문접수, fpS.ActiveRowIndex, fpS.ActiveColumnIndex)
 
         Finally
             Conn주문접수.Close()
@@ -337,8 +337,8 @@ Partial Public Class Desk용지주문관리
         ' iah and iai are built from the same config.x서버시계 value, so both get the same stamp.
         iah = util.DTOC4(config.x서버시계, False) & "" & util.drLEFT(Format(config.x서버시계, ""), 5)
         iai = util.DTOC4(config.x서버시계, False) & "" & util.drLEFT(Format(config.x서버시계, ""), 5)
-        iaj = fpS.Cells(crow, ibq.pos("", True, True)).Text
-        iam = fpS.Cells(crow, ibq.pos("", True, True)).Text
+        iaj = fpS.Cells(crow, m_목록열위치.pos("", True, True)).Text
+        iam = fpS.Cells(crow, m_목록열위치.pos("", True, True)).Text
         iaf = 0
         iag = 0
 

@@ -19,10 +19,10 @@ Partial Public Class Desk용지주문관리
     ''' dropped, so a failure leaves the memo unchanged.
     ''' </summary>
     Sub MemoAUpdate(ByVal ARow As Integer)
-        iam = fpS.Cells(ARow, ibq.pos("", True, True)).Text
+        iam = fpS.Cells(ARow, m_목록열위치.pos("", True, True)).Text
         ' When the cell text is not numeric, the method stops before any connection is opened.
         If Not IsNumeric(iam) Then Exit Sub
-        iae = CInt(fpS.Cells(ARow, ibq.pos("", True, True)).Text)
+        m_작업번호 = CInt(fpS.Cells(ARow, m_목록열위치.pos("", True, True)).Text)
 
         Dim adp As OleDbDataAdapter
         Dim Dt As DataTable
@@ -68,7 +68,7 @@ Partial Public Class Desk용지주문관리
                     ' Single quotes in the memo are doubled so they cannot end the SQL string
                     ' literal. The update is sent through UtilWebService.NoneQryHome rather than
                     ' through SCnn.
-                    Sql = "Update xa_jupsu set memoA='" & Replace(cSON, "'", "''") & "' Where chulgosu=" & CStr(iae)
+                    Sql = "Update xa_jupsu set memoA='" & Replace(cSON, "'", "''") & "' Where chulgosu=" & CStr(m_작업번호)
                     Dim bOK As Boolean = UtilWebService.NoneQryHome(Sql, "")
                 End With
 
@@ -159,8 +159,8 @@ Partial Public Class Desk용지주문관리
 
                 Case DialogResult.Yes
 
-                    ' iae holds the order number from the most recent MemoAUpdate call.
-                    Dim SQL As String = "Update jupsu set valid_start='<반품>' Where chulgosu=" & CStr(iae)
+                    ' m_작업번호 holds the order number from the most recent MemoAUpdate call.
+                    Dim SQL As String = "Update jupsu set valid_start='<반품>' Where chulgosu=" & CStr(m_작업번호)
                     Dim Cmd As OleDbCommand = cnn.CreateCommand
                     Cmd.CommandText = SQL
                     Cmd.ExecuteNonQuery()

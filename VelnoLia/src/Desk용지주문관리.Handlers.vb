@@ -25,7 +25,7 @@ Partial Public Class Desk용지주문관리
 
     ''' <summary>
     ''' Needs the clicked row to be selected in column 0, which fpS_CellClick arranges. The method
-    ''' records iae and fills xMAC복사 slots 0 to 3 with 품명, the cleaned 순번, 담당소비자 and 거래처전화번호, in
+    ''' records m_작업번호 and fills xMAC복사 slots 0 to 3 with 품명, the cleaned 순번, 담당소비자 and 거래처전화번호, in
     ''' that order.
     ''' </summary>
     Private Sub 상호검색(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -42,20 +42,20 @@ Partial Public Class Desk용지주문관리
             Exit Sub
         End If
 
-        sMAC = fpS.Cells(iR, ibq.pos("순번", True)).Text
+        sMAC = fpS.Cells(iR, m_목록열위치.pos("순번", True)).Text
         ' Marker characters are stripped so that slot 1 holds the bare 순번. For example, "》12"
         ' becomes "12".
         sMAC = STRT(sMAC, "》", "")
         sMAC = STRT(sMAC, "↑")
 
 
-        ' iae is set here, so later image and deposit actions follow the row picked last.
-        iae = fpS.Cells(iR, ibq.pos("일련번호", True)).Value
+        ' m_작업번호 is set here, so later image and deposit actions follow the row picked last.
+        m_작업번호 = fpS.Cells(iR, m_목록열위치.pos("일련번호", True)).Value
 
-        xMAC복사(0) = fpS.Cells(iR, ibq.pos("품명", True)).Text
+        xMAC복사(0) = fpS.Cells(iR, m_목록열위치.pos("품명", True)).Text
         xMAC복사(1) = sMAC
-        xMAC복사(2) = fpS.Cells(iR, ibq.pos("담당소비자", True)).Text
-        xMAC복사(3) = fpS.Cells(iR, ibq.pos("거래처전화번호", True)).Text
+        xMAC복사(2) = fpS.Cells(iR, m_목록열위치.pos("담당소비자", True)).Text
+        xMAC복사(3) = fpS.Cells(iR, m_목록열위치.pos("거래처전화번호", True)).Text
 
         SIGN(xMAC복사(0) & " " & xMAC복사(3), 1, , False, False, True)
         x상담창_상호검색 = F순상호(xMAC복사(0))
@@ -116,7 +116,7 @@ Partial Public Class Desk용지주문관리
         ' three listed names.
         If xJIGWON <> "" And Not DrLEFT(ian, 7) = "가나다라마" And Not DrLEFT(ian, 6) = "누리상사" And Not DrLEFT(ian, 6) = "바다상사" Then
 
-            iah = fpS.Cells(iR, ibq.pos("문의내용", True)).Text
+            iah = fpS.Cells(iR, m_목록열위치.pos("문의내용", True)).Text
             ' The empty Then branch lets the delete continue when iap is "출력완료" or the entry's
             ' leading date is more than 30 days before x서버시계. For example, an entry dated 31 days
             ' back passes, while one dated 29 days back is refused unless it is printed.
@@ -128,7 +128,7 @@ Partial Public Class Desk용지주문관리
             End If
 
             ' This check runs only after the age rule has passed, so both must hold.
-            If fpS.Cells(iR, ibq.pos("입력자", True)).Text <> hyx Then
+            If fpS.Cells(iR, m_목록열위치.pos("입력자", True)).Text <> hyx Then
                 oConn.Close()
                 MsgBox("자신이 입력건만 삭제 가능합니다....")
                 Exit Sub
@@ -136,23 +136,23 @@ Partial Public Class Desk용지주문관리
         End If
         ' The title shows the 1-based row position (iR + 1) and the 순번. Answering No closes the
         ' connection and stops.
-        If MsgBox("삭제후[취소]불가능," & DrLEFT(ian, 20), vbYesNo, "존재확인 1/30=" & CStr(iR + 1) & " " & fpS.Cells(iR, ibq.pos("순번", True)).Text) = vbNo Then oConn.Close() : Exit Sub
+        If MsgBox("삭제후[취소]불가능," & DrLEFT(ian, 20), vbYesNo, "존재확인 1/30=" & CStr(iR + 1) & " " & fpS.Cells(iR, m_목록열위치.pos("순번", True)).Text) = vbNo Then oConn.Close() : Exit Sub
 
-        _iN = fpS.Cells(iR, ibq.pos("일련번호", True)).Value
+        _iN = fpS.Cells(iR, m_목록열위치.pos("일련번호", True)).Value
 
         SQL = "DELETE FROM ms문의 WHERE 일련번호=" & CStr(_iN)
         oCmd = oConn.CreateCommand
         oCmd.CommandText = SQL
         oCmd.ExecuteNonQuery()
 
-        ibz(oConn, -1)
+        F목록새로고침(oConn, -1)
         oConn.Close()
 
     End Sub
 
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        ' Pressing Enter runs iet with the same sender and event arguments.
-        If e.KeyCode = Keys.Enter Then iet(sender, e)
+        ' Pressing Enter runs bt검색_Click with the same sender and event arguments.
+        If e.KeyCode = Keys.Enter Then bt검색_Click(sender, e)
     End Sub
 
     Private Sub 답변_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb답변.MouseHover, tb질문.MouseHover, fp.MouseHover
@@ -192,9 +192,9 @@ Partial Public Class Desk용지주문관리
             ' therefore only clears the flag, and a refresh can happen no earlier than the
             ' following expiry.
             If x서비스타이머_한번쉬기 = True Then x서비스타이머_한번쉬기 = False : Exit Sub
-            ' icy runs only when auto-refresh is shown and checked and 저장보내기 is hidden.
+            ' F자동새로고침 runs only when auto-refresh is shown and checked and 저장보내기 is hidden.
             If (ck자동갱신.Visible = True AndAlso ck자동갱신.Checked = True) And bt저장보내기.Visible = False Then
-                icy()
+                F자동새로고침()
             End If
 
             hzb = Now
@@ -237,7 +237,7 @@ Partial Public Class Desk용지주문관리
 
     ''' <summary>
     ''' Reads the chosen file whole and stores it as a binary parameter in the 이미지 column of row
-    ''' iae. Cancelling the dialog does nothing, and any exception is shown as a message.
+    ''' m_작업번호. Cancelling the dialog does nothing, and any exception is shown as a message.
     ''' </summary>
     Private Sub imgUP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgUP.Click
 
@@ -261,7 +261,7 @@ Partial Public Class Desk용지주문관리
                 Using connDB As New OleDbConnection(HostConnStr)
                     connDB.Open()
                     Dim strQuery As String
-                    strQuery = "UPDATE ms문의 SET 이미지 = ? WHERE 일련번호=" & iae
+                    strQuery = "UPDATE ms문의 SET 이미지 = ? WHERE 일련번호=" & m_작업번호
 
                     Dim cmdExecute As New OleDbCommand(strQuery, connDB)
                     cmdExecute.Parameters.Add("@Image", OleDbType.Binary, byteData.Length).Value = byteData
@@ -281,7 +281,7 @@ Partial Public Class Desk용지주문관리
     End Sub
 
     ''' <summary>
-    ''' Loads the 이미지 value of row iae and decodes it as an Image before anything else happens. Data
+    ''' Loads the 이미지 value of row m_작업번호 and decodes it as an Image before anything else happens. Data
     ''' that does not decode falls into the Catch and shows its message.
     ''' </summary>
     Private Sub imgDN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgDN.Click
@@ -292,7 +292,7 @@ Partial Public Class Desk용지주문관리
             Dim connDB As New OleDbConnection(HostConnStr)
             connDB.Open()
             Dim strQuery As String
-            strQuery = "Select 이미지 from ms문의 where 일련번호=" & iae
+            strQuery = "Select 이미지 from ms문의 where 일련번호=" & m_작업번호
 
 
             Dim cmdExecute As New OleDbCommand(strQuery, connDB)
@@ -312,9 +312,9 @@ Partial Public Class Desk용지주문관리
             End If
 
             Dim IMG변환 As String
-            ' For iae 1503 the path is XDIR & "임시작업일정\1503.BMP", and each download for the same
+            ' For m_작업번호 1503 the path is XDIR & "임시작업일정\1503.BMP", and each download for the same
             ' entry overwrites that file.
-            IMG변환 = XDIR & "임시작업일정\" & CStr(iae) & ".BMP"
+            IMG변환 = XDIR & "임시작업일정\" & CStr(m_작업번호) & ".BMP"
 
             System.IO.File.WriteAllBytes(IMG변환, imgData)
             Dim p = New Process()
@@ -336,7 +336,7 @@ Partial Public Class Desk용지주문관리
         Dim iR As Integer = fpS.ActiveRowIndex
 
         ' Only rows whose 문의내용 starts with "《예약접수》" can be linked.
-        If fpS.IsSelected(iR, 0) = False Or Not DrLEFT(fpS.Cells(iR, ibq.pos("문의내용", True)).Text, 6) = "《예약접수》" Then
+        If fpS.IsSelected(iR, 0) = False Or Not DrLEFT(fpS.Cells(iR, m_목록열위치.pos("문의내용", True)).Text, 6) = "《예약접수》" Then
             SIGN("예약접수 건에서[커서]클릭해주세요!!!", 2, , True, False, True)
             Exit Sub
         End If
@@ -355,7 +355,7 @@ Partial Public Class Desk용지주문관리
 
             s상호 = sRet(1)
             s전화 = CStr(DBUtil.GuraeRead("전화번호", CInt(sRet(0)), True, False))
-            _iN = fpS.Cells(iR, ibq.pos("일련번호", True)).Value
+            _iN = fpS.Cells(iR, m_목록열위치.pos("일련번호", True)).Value
 
             oConn = New OleDbConnection(HostConnStr)
             oConn.Open()
@@ -431,11 +431,11 @@ Partial Public Class Desk용지주문관리
 
         Dim _s순번 As String
         Dim _s내용 As String
-        _s순번 = fpS.Cells(iR, ibq.pos("순번", True)).Text
-        _s내용 = fpS.Cells(iR, ibq.pos("문의내용", True)).Text
+        _s순번 = fpS.Cells(iR, m_목록열위치.pos("순번", True)).Text
+        _s내용 = fpS.Cells(iR, m_목록열위치.pos("문의내용", True)).Text
         Dim oConn As New OleDbConnection(HostConnStr)
         Select Case sC
-            Case ibq.pos("순번", True)
+            Case m_목록열위치.pos("순번", True)
 
                 ck자동갱신.Checked = False
 
@@ -448,8 +448,8 @@ Partial Public Class Desk용지주문관리
                 End If
 
             ' Clicks in these columns and in 담당소비자 change neither auto-refresh nor the connection.
-            Case ibq.pos("거래처전화", True), ibq.pos("분류", True), ibq.pos("상담일자", True), ibq.pos("입력자", True)
-            Case ibq.pos("담당소비자", True)
+            Case m_목록열위치.pos("거래처전화", True), m_목록열위치.pos("분류", True), m_목록열위치.pos("상담일자", True), m_목록열위치.pos("입력자", True)
+            Case m_목록열위치.pos("담당소비자", True)
             Case Else
                 ck자동갱신.Checked = False
                 oConn.Open()
@@ -459,7 +459,7 @@ Partial Public Class Desk용지주문관리
 
         ' This check matches the six-character bracketed marker, like the check in
         ' 거래처연결.
-        If DrLEFT(fpS.Cells(iR, ibq.pos("문의내용", True)).Text, 6) = "《예약접수》" Then
+        If DrLEFT(fpS.Cells(iR, m_목록열위치.pos("문의내용", True)).Text, 6) = "《예약접수》" Then
 
             icc(iR)
             If oConn.State <> ConnectionState.Open Then oConn.Open()
@@ -485,7 +485,7 @@ Partial Public Class Desk용지주문관리
     End Sub
 
     ''' <summary>
-    ''' Fills config.OCommMsgBank from the row picked last (iae) and from read거래처정보. It then opens
+    ''' Fills config.OCommMsgBank from the row picked last (m_작업번호) and from read거래처정보. It then opens
     ''' DeskTeltaDex after all the fields are set.
     ''' </summary>
     Private Sub KTP계좌조회_자동입력(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm입금검색.Click
@@ -502,7 +502,7 @@ Partial Public Class Desk용지주문관리
 
 
         config.OCommMsgBank.Which메신저 = "카톡"
-        config.OCommMsgBank.autokeyQNA = iae
+        config.OCommMsgBank.autokeyQNA = m_작업번호
         config.OCommMsgBank.계좌검색열_상호 = read거래처정보("상호") & "-" & read거래처정보("담당")
         config.OCommMsgBank.계좌시작일자요청 = read거래처정보("계좌조회시작일")
 

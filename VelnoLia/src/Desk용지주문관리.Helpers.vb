@@ -24,11 +24,11 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Account text of fpAIS, cleared when the detail is reset.
     ''' </summary>
-    Private iac As String
+    Private m_계좌텍스트 As String
     ''' <summary>
     ''' Font of a 분류1 cell whose customer text holds "±"; Nothing keeps the sheet's font.
     ''' </summary>
-    Private iad As System.Drawing.Font
+    Private m_분류1글꼴 As System.Drawing.Font
 
     Private Sub waitCursor(ByVal b As Boolean)
         If b Then Me.Cursor = Cursors.WaitCursor Else Me.Cursor = Cursors.Arrow
@@ -52,7 +52,7 @@ Partial Public Class Desk용지주문관리
     ''' Puts the list back as it was: reloads it the way bt새로고침 does.
     ''' </summary>
     Private Sub tuS(ByVal cn As OleDbConnection)
-        ibz(cn, -1)
+        F목록새로고침(cn, -1)
     End Sub
 
     ''' <summary>
@@ -71,7 +71,7 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Selects the matched row of Fp계좌조회.
     ''' </summary>
-    Private Sub ifj(ByVal row As Integer)
+    Private Sub F계좌조회행선택(ByVal row As Integer)
         With Fp계좌조회.ActiveSheet
             .ClearSelection()
             .SetActiveCell(row, 0)
@@ -94,10 +94,10 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Automatic refresh of the list, as bt새로고침 does it.
     ''' </summary>
-    Private Sub icy()
+    Private Sub F자동새로고침()
         Dim cn As New OleDbConnection(HostConnStr)
         cn.Open()
-        ibz(cn, -1)
+        F목록새로고침(cn, -1)
         cn.Close()
     End Sub
 
@@ -106,12 +106,12 @@ Partial Public Class Desk용지주문관리
     End Function
 
     ''' <summary>
-    ''' Matches the selected order's deposit (iew); when it stops, the reason left in ibl is shown.
+    ''' Matches the selected order's deposit (F입금자동매칭); when it stops, the reason left in m_입금매칭결과 is shown.
     ''' </summary>
     Private Sub idy(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim cn As New OleDbConnection(HostConnStr)
         cn.Open()
-        If Not iew(cn) AndAlso ibl <> "" Then MsgBox(ibl)
+        If Not F입금자동매칭(cn) AndAlso m_입금매칭결과 <> "" Then MsgBox(m_입금매칭결과)
         If cn.State = ConnectionState.Open Then cn.Close()
     End Sub
 

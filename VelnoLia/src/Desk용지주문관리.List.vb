@@ -17,7 +17,7 @@ Partial Public Class Desk용지주문관리
     Dim hzw As DataTable
     ''' <summary>
     ''' These shared per-row fields are overwritten for every row in both passes, so they only hold
-    ''' the current row's values at the moment icb is called.
+    ''' the current row's values at the moment F행갱신 is called.
     ''' </summary>
     Dim iai As String
     Dim iak As String
@@ -30,7 +30,7 @@ Partial Public Class Desk용지주문관리
     ''' and anything else, including -1, takes the chosen day. Rows are then drawn in two passes
     ''' that share one running row index.
     ''' </summary>
-    Private Sub ica(ByVal CN As System.Data.OleDb.OleDbConnection, Optional ByVal 발송_대상 As Integer = -1)
+    Private Sub F주문목록읽기(ByVal CN As System.Data.OleDb.OleDbConnection, Optional ByVal 발송_대상 As Integer = -1)
 
         Dim 주문입력_문류_변경중 As Boolean = False
         Dim 처리_미완료건있음 As Boolean = False
@@ -181,7 +181,7 @@ Partial Public Class Desk용지주문관리
             Dim dr As DataRowView
             dr = hzw.DefaultView.Item(i)
 
-            iae = CInt(dr.Item("id"))
+            m_작업번호 = CInt(dr.Item("id"))
             iaj = NullToStr(dr.Item("print_state"))
             iak = NullToStr(dr.Item("주문상태"))
             iap = NullToStr(dr.Item("copy_state"))
@@ -240,8 +240,8 @@ Partial Public Class Desk용지주문관리
 
                 End If
 
-                ' icb receives the grid row index after all shared fields for this row are set.
-                icb(지시번호, True)
+                ' F행갱신 receives the grid row index after all shared fields for this row are set.
+                F행갱신(지시번호, True)
             End If
             dr = Nothing
         Next
@@ -252,7 +252,7 @@ Partial Public Class Desk용지주문관리
 
             Dim dr As DataRowView
             dr = hzw.DefaultView.Item(i)
-            iae = CInt(dr.Item("id"))
+            m_작업번호 = CInt(dr.Item("id"))
             iaj = NullToStr(dr.Item("print_state"))
             iak = NullToStr(dr.Item("주문상태"))
             iap = NullToStr(dr.Item("copy_state"))
@@ -272,7 +272,7 @@ Partial Public Class Desk용지주문관리
             If (iap <> "요청") And (iap <> "확인중") Then
 
                 지시번호 += 1
-                icb(지시번호, True)
+                F행갱신(지시번호, True)
 
                 If Not 처리_미완료건있음 And Not (drLEFT(iai, 10) = DTOC4(Today, False)) Then
                     ' Only the first non-request row whose sendDate is not today gets a 2-point

@@ -10,7 +10,7 @@ Partial Public Class Desk용지주문관리
     ''' Returns False only when the user declines to re-register an existing message; every other
     ''' path writes the row, updates the log and returns True.
     ''' </summary>
-    Private Function ien(conn As OleDbConnection) As Boolean
+    Private Function F메시지등록(conn As OleDbConnection) As Boolean
         '[주문자]
         Dim aOrderID = fpAIS.Cells(8, 1).Text
         '[결제금액]
@@ -91,17 +91,17 @@ Partial Public Class Desk용지주문관리
             ' @@IDENTITY returns the last identity generated on this connection, so it must run on
             ' the same conn right after Update to get the new row's number.
             oCmd.CommandText = "select @@IDENTITY"
-            ' Storing the new identity in ibd.PAPER lets ieo write it into the log message and
+            ' Storing the new identity in ibd.PAPER lets F사용자정보변경 write it into the log message and
             ' makes a later call update this row instead of inserting again.
             ibd.PAPER = CInt(oCmd.ExecuteScalar)
             If ibd.예금주 <> "" Then
                 ibd.is용지승인여부 = "Y"
-                ieo(conn, "용지승인여부", CStr(ibd.PAPER), True)
+                F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
                 lb안내.Text = "주문자의 입금확인을 요청하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
                 lb안내.ForeColor = Color.Blue
             Else
                 ibd.is용지승인여부 = "N"
-                ieo(conn, "용지승인여부", CStr(ibd.PAPER), True)
+                F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
                 lb안내.Text = "주문자의 주문을 비승인하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
                 lb안내.ForeColor = Color.Red
             End If
@@ -118,7 +118,7 @@ Partial Public Class Desk용지주문관리
             OleDbAdapt.Update(oleDt)
 
             ibd.is용지승인여부 = "Y"
-            ieo(conn, "용지승인여부", CStr(ibd.PAPER), True)
+            F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
             lb안내.Text = "주문자의 입금확인을 요청하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
             lb안내.ForeColor = Color.Blue
         Else
@@ -129,7 +129,7 @@ Partial Public Class Desk용지주문관리
             OleDbAdapt.Update(oleDt)
 
             ibd.is용지승인여부 = "N"
-            ieo(conn, "용지승인여부", CStr(ibd.PAPER), True)
+            F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
             lb안내.Text = "주문자의 주문을 비승인하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
             lb안내.ForeColor = Color.Red
         End If
@@ -140,11 +140,11 @@ Partial Public Class Desk용지주문관리
     End Function
 
     ''' <summary>
-    ''' Reads the log row for order iae, decodes its 사용자정보 into a fresh COrderMsn, changes one field
+    ''' Reads the log row for order m_작업번호, decodes its 사용자정보 into a fresh COrderMsn, changes one field
     ''' chosen by key, re-encodes it and saves it, then calls icp when writeLog is True.
     ''' </summary>
-    Private Sub ieo(conn As OleDbConnection, key As String, value As String, Optional writeLog As Boolean = True)
-        Dim logQuery As String = "select * from " & "[" & "23))" & "로그기록]" & " where ORDERID=" & CStr(iae)
+    Private Sub F사용자정보변경(conn As OleDbConnection, key As String, value As String, Optional writeLog As Boolean = True)
+        Dim logQuery As String = "select * from " & "[" & "23))" & "로그기록]" & " where ORDERID=" & CStr(m_작업번호)
         Dim OleDbAdapt_로그 As OleDbDataAdapter = New OleDbDataAdapter(logQuery, conn)
         Dim OleDbBldr_로그 As OleDbCommandBuilder = New OleDbCommandBuilder(OleDbAdapt_로그)
         Dim Dt_로그 As DataTable = New DataTable
@@ -191,15 +191,15 @@ Partial Public Class Desk용지주문관리
 #End Region
 
 
-    Private Sub iep(sender As Object, e As System.EventArgs) Handles bt전일.Click
+    Private Sub bt전일_Click(sender As Object, e As System.EventArgs) Handles bt전일.Click
         Me.dt1.Value = Me.dt1.Value.AddDays(-1)
     End Sub
 
-    Private Sub ieq(sender As Object, e As System.EventArgs) Handles ctm상호수정.Click
-        ier(sender, e)
+    Private Sub ctm상호수정_Click(sender As Object, e As System.EventArgs) Handles ctm상호수정.Click
+        bt거래처수정_Click(sender, e)
     End Sub
 
-    Private Sub ier(sender As Object, e As System.EventArgs) Handles bt거래처수정.Click
+    Private Sub bt거래처수정_Click(sender As Object, e As System.EventArgs) Handles bt거래처수정.Click
         ' Needs a loaded detail sheet, a selected ledger row and a nonzero customer code in
         ' fpAIS(1,2) before opening the lookup.
         If fpAIS.RowCount = 0 Then Return
@@ -218,26 +218,26 @@ Partial Public Class Desk용지주문관리
         frm.Dispose()
     End Sub
 
-    Private Sub ies(sender As Object, e As System.EventArgs) Handles bt택배관리.Click
+    Private Sub bt택배관리_Click(sender As Object, e As System.EventArgs) Handles bt택배관리.Click
         F독립폼관리(New Desk용지택배승인, "", False, False)
     End Sub
 
-    Private Sub iet(sender As Object, e As System.EventArgs) Handles bt검색.Click
+    Private Sub bt검색_Click(sender As Object, e As System.EventArgs) Handles bt검색.Click
         hzr = True
-        ' hzr is set before the reload so ibz runs with it True; the connection is opened only for
+        ' hzr is set before the reload so F목록새로고침 runs with it True; the connection is opened only for
         ' this call and closed right after.
         Using Hostconnection As New OleDbConnection(HostConnStr)
-            Hostconnection.Open() : ibz(Hostconnection, -4) : Hostconnection.Close()
+            Hostconnection.Open() : F목록새로고침(Hostconnection, -4) : Hostconnection.Close()
         End Using
     End Sub
 
-    Private Sub ieu(sender As Object, e As System.EventArgs) Handles ctm팩스상호등록.Click
+    Private Sub ctm팩스상호등록_Click(sender As Object, e As System.EventArgs) Handles ctm팩스상호등록.Click
         If fpS.RowCount = 0 Then Return
 
         Dim row = fpS.ActiveRowIndex
         ' Only selected rows whose V주문자ID starts with K_REM_ may be linked; every other row gets
         ' the usage notice.
-        If Not fpS.IsSelected(row, 0) Or drLEFT(fpS.Cells(row, ibq.pos("V주문자ID", True, True)).Text, 6) <> "K_REM_" Then
+        If Not fpS.IsSelected(row, 0) Or drLEFT(fpS.Cells(row, m_목록열위치.pos("V주문자ID", True, True)).Text, 6) <> "K_REM_" Then
             SIGN("'현상금주문'의 'PAPER주문'에서만 이용해주세요." & vbCr & vbCr & _
                  "<주의>" & vbCr & _
                  "이미 거래처로 등록이 완료된 고객만 이용 가능하며," & vbCr & _
@@ -258,7 +258,7 @@ Partial Public Class Desk용지주문관리
             Dim DB상호2 = CStr(DBUtil.GuraeRead("상호", CInt(aArr(0)), True, False))
             Dim FAX번호 = CStr(DBUtil.GuraeRead("FAX번호", CInt(aArr(0)), False, False))
 
-            Dim aPOS = CInt(fpS.Cells(row, ibq.pos("DDDDfpS", True, True)).Value)
+            Dim aPOS = CInt(fpS.Cells(row, m_목록열위치.pos("DDDDfpS", True, True)).Value)
 
             Dim ou = New OleDbConnection(HostConnStr) : ou.Open()
             Try
@@ -281,12 +281,12 @@ Partial Public Class Desk용지주문관리
         End If
     End Sub
 
-    Private Sub iev(sender As Object, e As System.EventArgs) Handles ctm거래처지정해제.Click
+    Private Sub ctm거래처지정해제_Click(sender As Object, e As System.EventArgs) Handles ctm거래처지정해제.Click
         If fpS.RowCount = 0 Then Return
         Dim row = fpS.ActiveRowIndex
-        Dim DB상호2 = fpS.Cells(row, ibq.pos("주문상호", True, True)).Text
-        Dim FAX번호 = fpS.Cells(row, ibq.pos("주문담당", True, True)).Text
-        Dim aPOS = CInt(fpS.Cells(row, ibq.pos("DDDDfpS", True, True)).Value)
+        Dim DB상호2 = fpS.Cells(row, m_목록열위치.pos("주문상호", True, True)).Text
+        Dim FAX번호 = fpS.Cells(row, m_목록열위치.pos("주문담당", True, True)).Text
+        Dim aPOS = CInt(fpS.Cells(row, m_목록열위치.pos("DDDDfpS", True, True)).Value)
         ' An empty 주문상호 cell means the row has no linked customer, so nothing is written.
         If DB상호2 = "" Then MsgBox("등록되어 있지않습니다") : Return
 

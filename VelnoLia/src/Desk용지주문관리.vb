@@ -28,11 +28,11 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Supply amount total; zero means the totals have not been built yet.
     ''' </summary>
-    Private ibj As Decimal
+    Private m_공급가합계 As Decimal
     ''' <summary>
-    ''' Tax total, kept in step with ibj.
+    ''' Tax total, kept in step with m_공급가합계.
     ''' </summary>
-    Private ibk As Decimal
+    Private m_세액합계 As Decimal
     ''' <summary>
     ''' Result or failure message for the caller, since the function itself returns only True or
     ''' False.
@@ -61,22 +61,22 @@ Partial Public Class Desk용지주문관리
         '================================================================
         '[단계 1]
         '================================================================
-        If ibj = 0 Then
+        If m_공급가합계 = 0 Then
             ' Rebuilds the totals from the line lists when none are stored. The block returns
             ' False only when the rebuilt total is still zero; otherwise the steps below run with
             ' the rebuilt totals.
-            ibj = 0
-            ibk = 0
+            m_공급가합계 = 0
+            m_세액합계 = 0
 
             For r = 0 To ibe.Count - 1  '한 전표에서 여러 row
-                ' Example: quantity 3 at unit price 1000 adds 3000 to ibj and 300 to ibk.
-                ibj = ibj + ibg(r) * ibh(r)
+                ' Example: quantity 3 at unit price 1000 adds 3000 to m_공급가합계 and 300 to m_세액합계.
+                m_공급가합계 = m_공급가합계 + ibg(r) * ibh(r)
                 ' With Option Strict Off, the Integer product times 0.1 is computed as Double and
                 ' then converted to Decimal when added.
-                ibk = ibk + ibg(r) * ibh(r) * 0.1
+                m_세액합계 = m_세액합계 + ibg(r) * ibh(r) * 0.1
             Next
 
-            If ibj = 0 Then
+            If m_공급가합계 = 0 Then
                 ' Set only when every row totalled to zero, for example all quantities 0.
                 ibm = "발행 금액 0원,발행 제외처리"
                 Return False
@@ -191,8 +191,8 @@ Partial Public Class Desk용지주문관리
             Case 2, 4, 23
                 oCmd.Parameters("영수청구").Value = 2
         End Select
-        oCmd.Parameters("공급가액").Value = ibj
-        oCmd.Parameters("세액").Value = ibk
+        oCmd.Parameters("공급가액").Value = m_공급가합계
+        oCmd.Parameters("세액").Value = m_세액합계
         oCmd.Parameters("과세").Value = ""
         oCmd.Parameters("발행사업자번호").Value = ""
         oCmd.Parameters("예비").Value = ""
@@ -232,8 +232,8 @@ Partial Public Class Desk용지주문관리
             oCmd.Parameters("규격" & PSTR(r)).Value = ""
             oCmd.Parameters("수량" & PSTR(r)).Value = 0
             oCmd.Parameters("단가" & PSTR(r)).Value = 0
-            oCmd.Parameters("공급가액" & PSTR(r)).Value = ibj
-            oCmd.Parameters("세액" & PSTR(r)).Value = ibk
+            oCmd.Parameters("공급가액" & PSTR(r)).Value = m_공급가합계
+            oCmd.Parameters("세액" & PSTR(r)).Value = m_세액합계
             oCmd.Parameters("비고" & PSTR(r)).Value = ""
 
         Next
@@ -252,7 +252,7 @@ Partial Public Class Desk용지주문관리
         Next
 
         ' With the example above this is 3000 + 300 = 3300.
-        oCmd.Parameters("합계").Value = ibj + ibk
+        oCmd.Parameters("합계").Value = m_공급가합계 + m_세액합계
         oCmd.Parameters("현금").Value = 0
         oCmd.Parameters("수표").Value = 0
         oCmd.Parameters("어음").Value = 0
