@@ -3,16 +3,16 @@ Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 Partial Public Class GURDAY
 
     ''' <summary>
-    ''' First and last year of the period uhc..uhd: 중복제거 reads one year column per year.
+    ''' First and last year of the period m기간시작일..m기간종료일: 중복제거 reads one year column per year.
     ''' </summary>
     Private ReadOnly Property uhe() As Integer
         Get
-            Return CInt(util.drVAL(util.drLEFT(uhc, 4), True))
+            Return CInt(util.drVAL(util.drLEFT(m기간시작일, 4), True))
         End Get
     End Property
     Private ReadOnly Property uhf() As Integer
         Get
-            Return CInt(util.drVAL(util.drLEFT(uhd, 4), True))
+            Return CInt(util.drVAL(util.drLEFT(m기간종료일, 4), True))
         End Get
     End Property
 
@@ -27,10 +27,10 @@ Partial Public Class GURDAY
     ''' The sales/purchase comparison reports (매출매입비교) have no body in this form: the run ends and
     ''' the inputs are unlocked again.
     ''' </summary>
-    Private Sub uid()
+    Private Sub F매출비교()
         Call 버튼상태(False)
     End Sub
-    Private Sub uie()
+    Private Sub F매입비교()
         Call 버튼상태(False)
     End Sub
 

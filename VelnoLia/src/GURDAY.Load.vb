@@ -27,8 +27,8 @@ Partial Public Class GURDAY
 
             ' When the cfg101/cfg102 setting is 0, the result form opens inside the main MDI
             ' window; otherwise it opens as a separate window.
-            If cfg숫자("cfg101", "cfg102", "") = 0 Then uhu.MdiParent = config.n메인폼
-            Me.uhu.Show()      '결과 출력
+            If cfg숫자("cfg101", "cfg102", "") = 0 Then m결과출력폼.MdiParent = config.n메인폼
+            Me.m결과출력폼.Show()      '결과 출력
 
             ' When the cfg103/cfg104 setting is 0, focus returns to the customer box, ready for
             ' the next request.
@@ -109,12 +109,12 @@ Partial Public Class GURDAY
     ''' <summary>
     ''' A fresh frmPRINT is created for each run and registered in config.al독립폼.
     ''' </summary>
-    Dim uhu As frmPRINT
+    Dim m결과출력폼 As frmPRINT
     '-----------------------------------------------------------------------------------
     Private Sub 인쇄하기(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt인쇄.Click
         출력시작일 = DTOC(Me.dt1.Value, False, 0)
         출력종료일 = DTOC(Me.dt2.Value, False, 0)
-        uhc = 출력시작일 : uhd = 출력종료일
+        m기간시작일 = 출력시작일 : m기간종료일 = 출력종료일
 
         ' If DemoCheck rejects the period, nothing is locked and no thread starts.
         If Not DemoCheck(출력시작일, 출력종료일, 출력시작년, 출력시작월, True) Then Exit Sub
@@ -126,7 +126,7 @@ Partial Public Class GURDAY
         ' Inputs are locked and 시작시간 is reset before the thread starts, so elapsed time counts
         ' from the actual start.
         Call 버튼상태(True)
-        uhu = New frmPRINT() : config.al독립폼.Add(New Object() {uhu, ""})
+        m결과출력폼 = New frmPRINT() : config.al독립폼.Add(New Object() {m결과출력폼, ""})
         th = New Thread(AddressOf 중복제거)
         th.Start()  '결과 출력
 
@@ -218,9 +218,9 @@ Partial Public Class GURDAY
             th.Abort()  '실행중지
             For i As Integer = config.al독립폼.Count - 1 To 0 Step -1
                 Dim 항목 As Object() = TryCast(config.al독립폼(i), Object())
-                If 항목 IsNot Nothing AndAlso 항목(0) Is uhu Then config.al독립폼.RemoveAt(i)
+                If 항목 IsNot Nothing AndAlso 항목(0) Is m결과출력폼 Then config.al독립폼.RemoveAt(i)
             Next
-            If uhu IsNot Nothing Then uhu.Dispose()
+            If m결과출력폼 IsNot Nothing Then m결과출력폼.Dispose()
             Call 버튼상태(False)
         End If
     End Sub

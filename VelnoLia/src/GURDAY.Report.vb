@@ -4,14 +4,14 @@ Partial Public Class GURDAY
     Private Sub 중복제거()
         If ck매출매입비교.Checked = True Then
             If rd매출.Checked = True Then
-                Call uid()
+                Call F매출비교()
             Else
-                Call uie()
+                Call F매입비교()
             End If
             Exit Sub
         End If
 
-        uht = F007_거래처판매현황()
+        m양식배열 = F007_거래처판매현황()
 
         Dim iCOL, iROW As Integer
         Dim mOUTROW, mFIELD, mFRM As Integer
@@ -21,26 +21,26 @@ Partial Public Class GURDAY
         Dim mSetI As String
         Dim mDATA As Object
 
-        ReDim mSUB(uht.GetUpperBound(0), 5)
+        ReDim mSUB(m양식배열.GetUpperBound(0), 5)
         If WORK = "담당자" Then
-            uhu.Text = TRIM(cfgRead("거래처판매", "", ""))
-            If uhu.Text = "" Then uhu.Text = STRT(Me.Text, "별", "")
-            uhg = "완료되지않은_장부_책번호없는장부_거래처판매"
-            uhj = "4"
-            uhk = ASPACE("5/12포인트(기본)", 20) & ",굴림,5/32포인트(기본)"
+            m결과출력폼.Text = TRIM(cfgRead("거래처판매", "", ""))
+            If m결과출력폼.Text = "" Then m결과출력폼.Text = STRT(Me.Text, "별", "")
+            m출력설정키 = "완료되지않은_장부_책번호없는장부_거래처판매"
+            m출력폭 = "4"
+            m출력글꼴 = ASPACE("5/12포인트(기본)", 20) & ",굴림,5/32포인트(기본)"
         Else
-            uhu.Text = TRIM(cfgRead("물건별판매", "", ""))
-            If uhu.Text = "" Then uhu.Text = STRT(Me.Text, "별", "")
-            uhg = "완료되지않은_장부_책번호없는장부_물건별판매"
-            uhj = "6"
-            uhk = ASPACE("5/12포인트(기본)", 20) & ",아름체,5/32포인트(기본)"
+            m결과출력폼.Text = TRIM(cfgRead("물건별판매", "", ""))
+            If m결과출력폼.Text = "" Then m결과출력폼.Text = STRT(Me.Text, "별", "")
+            m출력설정키 = "완료되지않은_장부_책번호없는장부_물건별판매"
+            m출력폭 = "6"
+            m출력글꼴 = ASPACE("5/12포인트(기본)", 20) & ",아름체,5/32포인트(기본)"
         End If
-        mLINE = cfgRead(uhg, uht(0, 0), "")
+        mLINE = cfgRead(m출력설정키, m양식배열(0, 0), "")
         If Val(SUBS(mLINE, 1, 2)) = 0 Then
-            mLINE = uht(0, 0)
+            mLINE = m양식배열(0, 0)
         End If
         mFRM = CInt(Val(SUBS(mLINE, 1, 2)))
-        If CHK_FORM(mFRM, uht.GetUpperBound(0), mLINE, "") = False Then
+        If CHK_FORM(mFRM, m양식배열.GetUpperBound(0), mLINE, "") = False Then
             Call 버튼상태(False)
             Exit Sub
         End If
@@ -48,10 +48,10 @@ Partial Public Class GURDAY
         For mFIELD = 1 To mFRM
             mCOL = CInt(Val(SUBS(mLINE, 4 * mFIELD - 1, 2)))
             mSUB(mFIELD, 0) = mCOL - 1
-            mSUB(mFIELD, 1) = uht(mCOL, 1)
-            mSUB(mFIELD, 2) = uht(mCOL, 2)
-            mSUB(mFIELD, 4) = uht(mCOL, 4)
-            mSUB(mFIELD, 5) = uht(mCOL, 5)
+            mSUB(mFIELD, 1) = m양식배열(mCOL, 1)
+            mSUB(mFIELD, 2) = m양식배열(mCOL, 2)
+            mSUB(mFIELD, 4) = m양식배열(mCOL, 4)
+            mSUB(mFIELD, 5) = m양식배열(mCOL, 5)
         Next
 
         ReDim uho(mFRM)
@@ -60,55 +60,55 @@ Partial Public Class GURDAY
         ReDim uhr(mFRM)
 
         ' 구조체를 스프레드의 구조로 바꿔 넣자..
-        ReDim uhu.spFIELD(mFRM - 1, 4)
+        ReDim m결과출력폼.spFIELD(mFRM - 1, 4)
         For mFIELD = 1 To mFRM
-            uhu.spFIELD(mFIELD - 1, 0) = mSUB(mFIELD, 1)
+            m결과출력폼.spFIELD(mFIELD - 1, 0) = mSUB(mFIELD, 1)
             If mFIELD = 1 Then
-                uhu.spFIELD(mFIELD - 1, 1) = ""
+                m결과출력폼.spFIELD(mFIELD - 1, 1) = ""
             Else
-                uhu.spFIELD(mFIELD - 1, 1) = mSUB(mFIELD, 4)
+                m결과출력폼.spFIELD(mFIELD - 1, 1) = mSUB(mFIELD, 4)
             End If
-            uhu.spFIELD(mFIELD - 1, 2) = mSUB(mFIELD, 5)
-            uhu.spFIELD(mFIELD - 1, 4) = mSUB(mFIELD, 0)
+            m결과출력폼.spFIELD(mFIELD - 1, 2) = mSUB(mFIELD, 5)
+            m결과출력폼.spFIELD(mFIELD - 1, 4) = mSUB(mFIELD, 0)
         Next
-        uhu.F항목변경값불러오기(uhg, 0)
+        m결과출력폼.F항목변경값불러오기(m출력설정키, 0)
 
-        ReDim uhu.spEXTEND(28, 1)
-        uhu.spEXTEND(0, 0) = "매입매출구분" : uhu.spEXTEND(0, 1) = ""
-        uhu.spEXTEND(1, 0) = "전표구분" : uhu.spEXTEND(1, 1) = "A:매출 B:매입"
-        uhu.spEXTEND(2, 0) = "전표번호" : uhu.spEXTEND(2, 1) = ""
-        uhu.spEXTEND(3, 0) = "거래처코드" : uhu.spEXTEND(3, 1) = ""
-        uhu.spEXTEND(4, 0) = "업체코드" : uhu.spEXTEND(4, 1) = ""
-        uhu.spEXTEND(5, 0) = "거래처/발주처" : uhu.spEXTEND(5, 1) = ""
-        uhu.spEXTEND(6, 0) = "사업자번호" : uhu.spEXTEND(6, 1) = ""
-        uhu.spEXTEND(7, 0) = "전화번호" : uhu.spEXTEND(7, 1) = ""
-        uhu.spEXTEND(8, 0) = "핸드폰" : uhu.spEXTEND(8, 1) = ""
-        uhu.spEXTEND(9, 0) = "팩스" : uhu.spEXTEND(9, 1) = ""
-        uhu.spEXTEND(10, 0) = "거래처대표자" : uhu.spEXTEND(10, 1) = ""
-        uhu.spEXTEND(11, 0) = "거래처담당자" : uhu.spEXTEND(11, 1) = ""
-        uhu.spEXTEND(12, 0) = "개인상호" : uhu.spEXTEND(12, 1) = ""
-        uhu.spEXTEND(13, 0) = "개인대표자" : uhu.spEXTEND(13, 1) = ""
-        uhu.spEXTEND(14, 0) = "거래처상호" : uhu.spEXTEND(14, 1) = ""
-        uhu.spEXTEND(15, 0) = "거래처주소-시군까지" : uhu.spEXTEND(15, 1) = ""
-        uhu.spEXTEND(16, 0) = "거래처주소-전부" : uhu.spEXTEND(16, 1) = ""
-        uhu.spEXTEND(17, 0) = "거래처비고" : uhu.spEXTEND(17, 1) = ""
-        uhu.spEXTEND(18, 0) = "제조사번호" : uhu.spEXTEND(18, 1) = ""
-        uhu.spEXTEND(19, 0) = "제조사명" : uhu.spEXTEND(19, 1) = ""
-        uhu.spEXTEND(20, 0) = "APTCODE" : uhu.spEXTEND(20, 1) = ""
-        uhu.spEXTEND(21, 0) = "품목분류" : uhu.spEXTEND(21, 1) = ""
-        uhu.spEXTEND(22, 0) = "품목분류코드" : uhu.spEXTEND(22, 1) = ""
-        uhu.spEXTEND(23, 0) = "보험코드" : uhu.spEXTEND(23, 1) = ""
-        uhu.spEXTEND(24, 0) = "세무처리" : uhu.spEXTEND(24, 1) = ""
-        uhu.spEXTEND(25, 0) = "세무처리코드" : uhu.spEXTEND(25, 1) = ""
-        uhu.spEXTEND(26, 0) = "기본카테고리" : uhu.spEXTEND(26, 1) = ""
-        uhu.spEXTEND(27, 0) = "바코드" : uhu.spEXTEND(27, 1) = ""
-        uhu.spEXTEND(28, 0) = "전화주문당시주소" : uhu.spEXTEND(28, 1) = ""
+        ReDim m결과출력폼.spEXTEND(28, 1)
+        m결과출력폼.spEXTEND(0, 0) = "매입매출구분" : m결과출력폼.spEXTEND(0, 1) = ""
+        m결과출력폼.spEXTEND(1, 0) = "전표구분" : m결과출력폼.spEXTEND(1, 1) = "A:매출 B:매입"
+        m결과출력폼.spEXTEND(2, 0) = "전표번호" : m결과출력폼.spEXTEND(2, 1) = ""
+        m결과출력폼.spEXTEND(3, 0) = "거래처코드" : m결과출력폼.spEXTEND(3, 1) = ""
+        m결과출력폼.spEXTEND(4, 0) = "업체코드" : m결과출력폼.spEXTEND(4, 1) = ""
+        m결과출력폼.spEXTEND(5, 0) = "거래처/발주처" : m결과출력폼.spEXTEND(5, 1) = ""
+        m결과출력폼.spEXTEND(6, 0) = "사업자번호" : m결과출력폼.spEXTEND(6, 1) = ""
+        m결과출력폼.spEXTEND(7, 0) = "전화번호" : m결과출력폼.spEXTEND(7, 1) = ""
+        m결과출력폼.spEXTEND(8, 0) = "핸드폰" : m결과출력폼.spEXTEND(8, 1) = ""
+        m결과출력폼.spEXTEND(9, 0) = "팩스" : m결과출력폼.spEXTEND(9, 1) = ""
+        m결과출력폼.spEXTEND(10, 0) = "거래처대표자" : m결과출력폼.spEXTEND(10, 1) = ""
+        m결과출력폼.spEXTEND(11, 0) = "거래처담당자" : m결과출력폼.spEXTEND(11, 1) = ""
+        m결과출력폼.spEXTEND(12, 0) = "개인상호" : m결과출력폼.spEXTEND(12, 1) = ""
+        m결과출력폼.spEXTEND(13, 0) = "개인대표자" : m결과출력폼.spEXTEND(13, 1) = ""
+        m결과출력폼.spEXTEND(14, 0) = "거래처상호" : m결과출력폼.spEXTEND(14, 1) = ""
+        m결과출력폼.spEXTEND(15, 0) = "거래처주소-시군까지" : m결과출력폼.spEXTEND(15, 1) = ""
+        m결과출력폼.spEXTEND(16, 0) = "거래처주소-전부" : m결과출력폼.spEXTEND(16, 1) = ""
+        m결과출력폼.spEXTEND(17, 0) = "거래처비고" : m결과출력폼.spEXTEND(17, 1) = ""
+        m결과출력폼.spEXTEND(18, 0) = "제조사번호" : m결과출력폼.spEXTEND(18, 1) = ""
+        m결과출력폼.spEXTEND(19, 0) = "제조사명" : m결과출력폼.spEXTEND(19, 1) = ""
+        m결과출력폼.spEXTEND(20, 0) = "APTCODE" : m결과출력폼.spEXTEND(20, 1) = ""
+        m결과출력폼.spEXTEND(21, 0) = "품목분류" : m결과출력폼.spEXTEND(21, 1) = ""
+        m결과출력폼.spEXTEND(22, 0) = "품목분류코드" : m결과출력폼.spEXTEND(22, 1) = ""
+        m결과출력폼.spEXTEND(23, 0) = "보험코드" : m결과출력폼.spEXTEND(23, 1) = ""
+        m결과출력폼.spEXTEND(24, 0) = "세무처리" : m결과출력폼.spEXTEND(24, 1) = ""
+        m결과출력폼.spEXTEND(25, 0) = "세무처리코드" : m결과출력폼.spEXTEND(25, 1) = ""
+        m결과출력폼.spEXTEND(26, 0) = "기본카테고리" : m결과출력폼.spEXTEND(26, 1) = ""
+        m결과출력폼.spEXTEND(27, 0) = "바코드" : m결과출력폼.spEXTEND(27, 1) = ""
+        m결과출력폼.spEXTEND(28, 0) = "전화주문당시주소" : m결과출력폼.spEXTEND(28, 1) = ""
 
-        uhu.Title = uhu.Text
-        uhu.c환경폭디폴트 = uhj
-        uhu.c환경폰트디폴트 = uhk
+        m결과출력폼.Title = m결과출력폼.Text
+        m결과출력폼.c환경폭디폴트 = m출력폭
+        m결과출력폼.c환경폰트디폴트 = m출력글꼴
 
-        uhu.fp정의(True, True)
+        m결과출력폼.fp정의(True, True)
 
         Dim bpart거래처 As Boolean = False, bpart품목 As Boolean = False
         If tb거래처시작범위.Text = "" And tb거래처끝범위.Text = "" Then bpart거래처 = True
@@ -155,9 +155,9 @@ Partial Public Class GURDAY
         Dim strCmd As String
         Dim mRANGE As String = MainUt.P정렬범위(mITEMRANGE, tb품목시작범위.Text, tb품목끝범위.Text, True, True)
         If ck개별거래처.Checked = False Then
-            uhu.SubTitle = New String() {YEAR4(uhc) + " ~ " + YEAR4(uhd), mCUSTRANGE + ctrC + mRANGE, ""}
+            m결과출력폼.SubTitle = New String() {YEAR4(m기간시작일) + " ~ " + YEAR4(m기간종료일), mCUSTRANGE + ctrC + mRANGE, ""}
         Else
-            uhu.SubTitle = New String() {mCustName + ctrC + YEAR4(uhc) + " ~ " + YEAR4(uhd), mCUSTRANGE + ctrC + mRANGE, ""}
+            m결과출력폼.SubTitle = New String() {mCustName + ctrC + YEAR4(m기간시작일) + " ~ " + YEAR4(m기간종료일), mCUSTRANGE + ctrC + mRANGE, ""}
         End If
 
         strCmd = "SELECT brcd,deal," & "sort1,spec1,sort2,spec2,sort3,spec3,code,name,"
@@ -178,14 +178,14 @@ Partial Public Class GURDAY
         For iCOL = uhe To uhf
             If ck개별거래처.Checked = False Then
                 strCmd = "SELECT sudang," & cYY(iCOL) & ",pnumber,code FROM abook WHERE print=' '"
-                strCmd = strCmd & " and date >= #" & uhc & "# and date <=#" & uhd & "# and " & mGUBN
+                strCmd = strCmd & " and date >= #" & m기간시작일 & "# and date <=#" & m기간종료일 & "# and " & mGUBN
             Else
                 If WORK = "담당자" Then ' 개인매출 인경우만
                     strCmd = "SELECT sudang," & cYY(iCOL) & ",pnumber,code,sudang,buscode,seller,buyer FROM abook WHERE print=' ' and (code=" & mCust & " or " & "buscode ='" & mCust & "')"
-                    strCmd = strCmd & " and date >= #" & uhc & "# and date <=#" & uhd & "# and " & mGUBN
+                    strCmd = strCmd & " and date >= #" & m기간시작일 & "# and date <=#" & m기간종료일 & "# and " & mGUBN
                 Else
                     strCmd = "SELECT sudang," & cYY(iCOL) & ",pnumber,code,sudang,buscode FROM abook WHERE print=' ' and code=" & mCust
-                    strCmd = strCmd & " and date >= #" & uhc & "# and date <=#" & uhd & "# and " & mGUBN
+                    strCmd = strCmd & " and date >= #" & m기간시작일 & "# and date <=#" & m기간종료일 & "# and " & mGUBN
                 End If
             End If
             Dim da매출 As New OleDb.OleDbDataAdapter(strCmd, cnn)
@@ -199,7 +199,7 @@ Partial Public Class GURDAY
             End Try
         Next
 
-        uhu.fpS.RowCount = dt품목.Rows.Count
+        m결과출력폼.fpS.RowCount = dt품목.Rows.Count
         mOUTROW = -1
         For iROW = 0 To dt품목.Rows.Count - 1
             dr품목 = dt품목.Rows(iROW)
@@ -207,23 +207,23 @@ Partial Public Class GURDAY
             If PART_FOUND(mFIELD, dr품목("brcd")) Then
                 mOUTROW = mOUTROW + 1
                 mSetI = NullToStr(dr품목(mWORK))
-                uhu.fpS.Cells(mOUTROW, uhu.pos("거래처코드", True)).Value = StrIF(drVAL(tb소계.Text, True) <= 0, mSetI, drLEFT(mSetI, CInt(drVAL(tb소계.Text, True))))
-                uhu.fpS.Cells(mOUTROW, uhu.pos("실거래처코드", True)).Value = mFIELD
-                uhu.fpS.Cells(mOUTROW, uhu.pos("거래처/발주처", True)).Value = dr품목("name")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("사업자번호", True)).Value = dr품목("buscode")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("전화번호", True)).Value = dr품목("tel")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("팩스", True)).Value = dr품목("fax")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("거래처대표자", True)).Value = dr품목("repname")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("거래처담당자", True)).Value = dr품목("undefinecust")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("개인상호", True)).Value = dr품목("corn")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("개인대표자", True)).Value = dr품목("ownername")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("거래처상호", True)).Value = dr품목("komname")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("거래처주소-시군까지", True)).Value = dr품목("kortel")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("거래처주소-전부", True)).Value = dr품목("komcode")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("제조사번호", True)).Value = dr품목("zip")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("제조사명", True)).Value = dr품목("juso1")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("APTCODE", True)).Value = dr품목("juso2")
-                uhu.fpS.Cells(mOUTROW, uhu.pos("바코드", True)).Text = NullToStr(dr품목("status"))
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("거래처코드", True)).Value = StrIF(drVAL(tb소계.Text, True) <= 0, mSetI, drLEFT(mSetI, CInt(drVAL(tb소계.Text, True))))
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("실거래처코드", True)).Value = mFIELD
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("거래처/발주처", True)).Value = dr품목("name")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("사업자번호", True)).Value = dr품목("buscode")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("전화번호", True)).Value = dr품목("tel")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("팩스", True)).Value = dr품목("fax")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("거래처대표자", True)).Value = dr품목("repname")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("거래처담당자", True)).Value = dr품목("undefinecust")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("개인상호", True)).Value = dr품목("corn")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("개인대표자", True)).Value = dr품목("ownername")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("거래처상호", True)).Value = dr품목("komname")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("거래처주소-시군까지", True)).Value = dr품목("kortel")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("거래처주소-전부", True)).Value = dr품목("komcode")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("제조사번호", True)).Value = dr품목("zip")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("제조사명", True)).Value = dr품목("juso1")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("APTCODE", True)).Value = dr품목("juso2")
+                m결과출력폼.fpS.Cells(mOUTROW, m결과출력폼.pos("바코드", True)).Text = NullToStr(dr품목("status"))
 
                 For iCOL = 1 To mFRM
                     mLOC = drAT("sort", mSUB(iCOL, 2), False)
@@ -264,14 +264,14 @@ Partial Public Class GURDAY
                     Else
                         mSetI = TRA(mDATA, mSUB(iCOL, 4), chrD, -1, -1)
                     End If
-                    uhu.fpS.Cells(mOUTROW, iCOL - 1).Text = mSetI
+                    m결과출력폼.fpS.Cells(mOUTROW, iCOL - 1).Text = mSetI
                 Next
             End If
             dr품목 = Nothing
         Next
 
-        uhu.fpS.RowCount = mOUTROW + 1
-        If uhu.fpS.RowCount = 0 Then
+        m결과출력폼.fpS.RowCount = mOUTROW + 1
+        If m결과출력폼.fpS.RowCount = 0 Then
             cnn.Close()
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Call 버튼상태(False)
@@ -281,8 +281,8 @@ Partial Public Class GURDAY
 
         Dim 판매단위원가 As CDatePrice
         If rd매출.Checked = True Then
-            If uhu.pos체크("단위원가", True) > -1 Then
-                판매단위원가 = New CDatePrice(cnn, uhc, uhd)
+            If m결과출력폼.pos체크("단위원가", True) > -1 Then
+                판매단위원가 = New CDatePrice(cnn, m기간시작일, m기간종료일)
             End If
         End If
 
@@ -316,7 +316,7 @@ Partial Public Class GURDAY
                 End If
             End If
 
-            iROW = FnumSCAN(uhu.fp, mFIELD, uhu.pos(chrD, True))
+            iROW = FnumSCAN(m결과출력폼.fp, mFIELD, m결과출력폼.pos(chrD, True))
             If iROW > -1 And mLOC > -1 Then
                 mPRINTSLIP = dr매출("printslip")
                 mCODENO = dr매출("code") ' 거래처코드
@@ -335,41 +335,41 @@ Partial Public Class GURDAY
 
                 If mROW = 1 Or mROW = 3 Or mROW = 19 Or mROW = 2 Or mROW = 4 Or m담당OR전체 Then
                     If mQ2 >= 0 Then
-                        uhu.fpS.Cells(iROW, uhu.pos("실판매수량", True)).Value = mP2
-                        uhu.fpS.Cells(iROW, uhu.pos("합계수량", True)).Value += mQ2
-                        uhu.fpS.Cells(iROW, uhu.pos("寃黠", True)).Value += mM2
+                        m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("실판매수량", True)).Value = mP2
+                        m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("합계수량", True)).Value += mQ2
+                        m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("寃黠", True)).Value += mM2
                         If mROW = 19 Then
-                            uhu.fpS.Cells(iROW, uhu.pos("공제", True)).Value += mW2
-                            uhu.fpS.Cells(iROW, uhu.pos("공급가", True)).Value += mHAPP
+                            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("공제", True)).Value += mW2
+                            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("공급가", True)).Value += mHAPP
                         Else
-                            uhu.fpS.Cells(iROW, uhu.pos("공급가계산식", True)).Value += PANVAT(mW2, mHAPP)
+                            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("공급가계산식", True)).Value += PANVAT(mW2, mHAPP)
                         End If
                         If rd매출.Checked = True Then
-                            If uhu.pos체크("寃黠이익", True) > -1 Then
+                            If m결과출력폼.pos체크("寃黠이익", True) > -1 Then
                                 m단가 = MainUt.Q원가(판매단위원가, mCODENO, mBARCOD, mROW, mFIELD, mQ2, mP2, mPRINTSLIP, -1, "")
                                 m이익 = ITEMMARG(mFIELD, mP2, m단가, mQ2)
-                                uhu.fpS.Cells(iROW, uhu.pos("寃黠이익", True)).Value += m이익
+                                m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("寃黠이익", True)).Value += m이익
                             End If
                         End If
                     Else
-                        uhu.fpS.Cells(iROW, uhu.pos("1H", True)).Value += ABS(mQ2)
-                        uhu.fpS.Cells(iROW, uhu.pos("2H", True)).Value += mM2
+                        m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("1H", True)).Value += ABS(mQ2)
+                        m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("2H", True)).Value += mM2
                         If mROW = 19 Then
-                            uhu.fpS.Cells(iROW, uhu.pos("3H", True)).Value += ABS(mW2)
-                            uhu.fpS.Cells(iROW, uhu.pos("4H", True)).Value += ABS(mHAPP)
+                            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("3H", True)).Value += ABS(mW2)
+                            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("4H", True)).Value += ABS(mHAPP)
                         Else
-                            uhu.fpS.Cells(iROW, uhu.pos("5H", True)).Value += ABS(PANVAT(mW2, mHAPP))
+                            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("5H", True)).Value += ABS(PANVAT(mW2, mHAPP))
                         End If
 
                         If rd매출.Checked = True Then
-                            If uhu.pos체크("寃黠이익", True) > -1 Then
+                            If m결과출력폼.pos체크("寃黠이익", True) > -1 Then
                                 If config.svBANIB_SUN = 0 Then
                                     m단가 = MainUt.Q원가(판매단위원가, mCODENO, mBARCOD, mROW, mFIELD, mQ2, mP2, mPRINTSLIP, -1, "")
                                     m이익 = ITEMMARG(mFIELD, mP2, m단가, mQ2)
                                 Else
                                     m이익 = 0
                                 End If
-                                uhu.fpS.Cells(iROW, uhu.pos("반품금이익", True)).Value -= m이익
+                                m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("반품금이익", True)).Value -= m이익
                             End If
                         End If
                     End If
@@ -377,9 +377,9 @@ Partial Public Class GURDAY
 
                 Select Case mROW
                     Case 1, 2
-                        uhu.fpS.Cells(iROW, uhu.pos("부가세", True)).Value += mW2
+                        m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("부가세", True)).Value += mW2
                     Case 3, 4
-                        uhu.fpS.Cells(iROW, uhu.pos("부가세", True)).Value += mW2
+                        m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("부가세", True)).Value += mW2
                 End Select
             End If
             dr매출 = Nothing
@@ -389,42 +389,42 @@ Partial Public Class GURDAY
 
         If ck입출고없는상품포함.Checked = False Then
             Dim iMOVROW As Integer = -1
-            For iROW = 0 To uhu.fpS.RowCount - 1
-                mQ1 = uhu.fpS.Cells(iROW, uhu.pos("합계수량", True)).Value
-                mQ3 = uhu.fpS.Cells(iROW, uhu.pos("재고수량", True)).Value
-                mQ2 = uhu.fpS.Cells(iROW, uhu.pos("실판매수량", True)).Value
-                mQ4 = uhu.fpS.Cells(iROW, uhu.pos("현재고수량", True)).Value
+            For iROW = 0 To m결과출력폼.fpS.RowCount - 1
+                mQ1 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("합계수량", True)).Value
+                mQ3 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("재고수량", True)).Value
+                mQ2 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("실판매수량", True)).Value
+                mQ4 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("현재고수량", True)).Value
                 If mQ1 <> 0 Or mQ2 <> 0 Or mQ3 <> 0 Or mQ4 <> 0 Then
                     iMOVROW = iMOVROW + 1
                     If iMOVROW <> iROW Then
-                        For mCOL = 0 To uhu.fpS.ColumnCount - 1
-                            uhu.fpS.Cells(iMOVROW, mCOL).Value = uhu.fpS.Cells(iROW, mCOL).Value
+                        For mCOL = 0 To m결과출력폼.fpS.ColumnCount - 1
+                            m결과출력폼.fpS.Cells(iMOVROW, mCOL).Value = m결과출력폼.fpS.Cells(iROW, mCOL).Value
                         Next
                     End If
                 End If
             Next
-            uhu.fpS.RowCount = iMOVROW + 1
+            m결과출력폼.fpS.RowCount = iMOVROW + 1
         Else
             Dim iMOVROW As Integer = -1
-            For iROW = 0 To uhu.fpS.RowCount - 1
-                mQ1 = uhu.fpS.Cells(iROW, uhu.pos("재고수량", True)).Value
-                mQ3 = uhu.fpS.Cells(iROW, uhu.pos("현거래처단가", True)).Value
-                mQ2 = uhu.fpS.Cells(iROW, uhu.pos("실판매수량", True)).Value
-                mQ4 = uhu.fpS.Cells(iROW, uhu.pos("현재고수량", True)).Value
-                mY = uhu.fpS.Cells(iROW, uhu.pos("총평균수량", True)).Text
+            For iROW = 0 To m결과출력폼.fpS.RowCount - 1
+                mQ1 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("재고수량", True)).Value
+                mQ3 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("현거래처단가", True)).Value
+                mQ2 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("실판매수량", True)).Value
+                mQ4 = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("현재고수량", True)).Value
+                mY = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("총평균수량", True)).Text
                 If mY.Trim.Length = 0 Or (mQ1 <> 0 Or mQ2 <> 0 Or mQ3 <> 0 Or mQ4 <> 0) Then
                     iMOVROW = iMOVROW + 1
                     If iMOVROW <> iROW Then
-                        For mCOL = 0 To uhu.fpS.ColumnCount - 1
-                            uhu.fpS.Cells(iMOVROW, mCOL).Value = uhu.fpS.Cells(iROW, mCOL).Value
+                        For mCOL = 0 To m결과출력폼.fpS.ColumnCount - 1
+                            m결과출력폼.fpS.Cells(iMOVROW, mCOL).Value = m결과출력폼.fpS.Cells(iROW, mCOL).Value
                         Next
                     End If
                 End If
             Next
-            uhu.fpS.RowCount = iMOVROW + 1
+            m결과출력폼.fpS.RowCount = iMOVROW + 1
         End If
-        If uhu.fpS.RowCount = 0 Then
-            uhu.Dispose() : cnn.Close()
+        If m결과출력폼.fpS.RowCount = 0 Then
+            m결과출력폼.Dispose() : cnn.Close()
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Call 버튼상태(False)
             MsgBox("입력된것없음")
@@ -435,11 +435,11 @@ Partial Public Class GURDAY
         Dim dt본사재고 As DataTable
         dt본사재고 = New DataTable
         Dim m전체ITEMCODE조건 As String = ""
-        If uhu.fpS.RowCount > 0 Then
-            If C매장재고.is재고조건처리(uhu.fpS.RowCount) Then
+        If m결과출력폼.fpS.RowCount > 0 Then
+            If C매장재고.is재고조건처리(m결과출력폼.fpS.RowCount) Then
                 m전체ITEMCODE조건 = "itemcode IN ("
-                For iROW = 0 To uhu.fpS.RowCount - 1
-                    m전체ITEMCODE조건 += uhu.fpS.Cells(iROW, uhu.pos("ITEMCODE", True)).Value & ","
+                For iROW = 0 To m결과출력폼.fpS.RowCount - 1
+                    m전체ITEMCODE조건 += m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("ITEMCODE", True)).Value & ","
                 Next
                 m전체ITEMCODE조건 = drLEFT(m전체ITEMCODE조건, m전체ITEMCODE조건.Length - 1) + ")"
             End If
@@ -448,28 +448,28 @@ Partial Public Class GURDAY
         m본사재고 = New C본사재고(dt본사재고) : m본사재고.itemcode조건 = m전체ITEMCODE조건
         m본사재고.F본사현재고산출(cnn)
 
-        For iROW = 0 To uhu.fpS.RowCount - 1
-            mFIELD = uhu.fpS.Cells(iROW, uhu.pos("실거래처코드", True)).Value
-            uhu.fpS.Cells(iROW, uhu.pos("1", True)).Value = TRA(uhu.fpS.Cells(iROW, uhu.pos("현거래처단가", True)).Value, config.xxPICEA, ql, -1, -1)
-            uhu.fpS.Cells(iROW, uhu.pos("재고수량", True)).Value = m본사재고.F본사현재고(mFIELD)
-            Dim m총평균수량 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("총평균수량", True)).Value
-            Dim m입고수 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("입고수", True)).Value
-            Dim m입고입금 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("입고입금", True)).Value
-            Dim m출고수 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("출고수", True)).Value
-            Dim m출고입금 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("출고입금", True)).Value
-            Dim m공제금 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("공제금", True)).Value
-            Dim m공제매출 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("공제매출", True)).Value
-            Dim m공제매입 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("공제매입", True)).Value
-            Dim m현재고수량 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("현재고수량", True)).Value
-            Dim m총손 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("총손실", True)).Value
-            Dim m실손실 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("실손실", True)).Value
-            Dim m손실 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("손실", True)).Value
-            Dim m이익이월이익 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("이익이월이익", True)).Value
-            Dim m총이익 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("총이익", True)).Value
-            Dim m기준수량 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("기준수량", True)).Value
-            Dim m기준금액 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("총입출고액", True)).Value
-            Dim m재고단가 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("재고단가", True)).Value
-            Dim m총1이익 As Decimal = uhu.fpS.Cells(iROW, uhu.pos("총1이익", True)).Value
+        For iROW = 0 To m결과출력폼.fpS.RowCount - 1
+            mFIELD = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("실거래처코드", True)).Value
+            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("1", True)).Value = TRA(m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("현거래처단가", True)).Value, config.xxPICEA, ql, -1, -1)
+            m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("재고수량", True)).Value = m본사재고.F본사현재고(mFIELD)
+            Dim m총평균수량 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("총평균수량", True)).Value
+            Dim m입고수 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("입고수", True)).Value
+            Dim m입고입금 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("입고입금", True)).Value
+            Dim m출고수 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("출고수", True)).Value
+            Dim m출고입금 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("출고입금", True)).Value
+            Dim m공제금 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("공제금", True)).Value
+            Dim m공제매출 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("공제매출", True)).Value
+            Dim m공제매입 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("공제매입", True)).Value
+            Dim m현재고수량 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("현재고수량", True)).Value
+            Dim m총손 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("총손실", True)).Value
+            Dim m실손실 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("실손실", True)).Value
+            Dim m손실 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("손실", True)).Value
+            Dim m이익이월이익 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("이익이월이익", True)).Value
+            Dim m총이익 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("총이익", True)).Value
+            Dim m기준수량 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("기준수량", True)).Value
+            Dim m기준금액 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("총입출고액", True)).Value
+            Dim m재고단가 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("재고단가", True)).Value
+            Dim m총1이익 As Decimal = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("총1이익", True)).Value
             Dim m입고량, m출고량, m총재고 As Decimal
             Dim m매입액, m매출액, m잔액계 As Decimal
             Dim m현재고액, m잔액차 As Decimal
@@ -492,14 +492,14 @@ Partial Public Class GURDAY
             For iCOL = 1 To mFRM
                 mSetI = drAT("sort", mSUB(iCOL, 2), False)
                 If mSetI > 0 Or StrASCAN(New String() {chrQQ, chrQ1, chrQ2, chrQ3}, mSUB(iCOL, 1)) > -1 Then
-                    mDATA = uhu.fpS.Cells(iROW, iCOL - 1).Text
+                    mDATA = m결과출력폼.fpS.Cells(iROW, iCOL - 1).Text
                 Else
                     mCOLs = mSUB(iCOL, 1)
                     Select Case mCOLs
                         Case chrQ4
-                            mDATA = uhu.fpS.Cells(iROW, uhu.pos("실판매수량", True)).Value
+                            mDATA = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("실판매수량", True)).Value
                         Case chrQ5
-                            mDATA = uhu.fpS.Cells(iROW, uhu.pos("합계수량", True)).Value
+                            mDATA = m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("합계수량", True)).Value
                         Case chrQ6
                             If m출고량 = 0 Then
                                 mDATA = 0
@@ -576,37 +576,37 @@ Partial Public Class GURDAY
                         uhr(iCOL) += mDATA
                     End If
                 End If
-                uhu.fpS.Cells(iROW, iCOL - 1).Text = mSetI
+                m결과출력폼.fpS.Cells(iROW, iCOL - 1).Text = mSetI
             Next
         Next
 
-        Call uhu.P합계표시(ck소계.Checked, False, "합계", 0, False, 1, ck소계만출력.Checked)
-        iROW = uhu.fpS.RowCount - 1
-        If rd매출.Checked = True AndAlso uhu.pos체크("寃黠용구분", True) > -1 And uhu.pos체크("寃黠", True) > -1 And uhu.pos체크("寃黠이익", True) > -1 Then
+        Call m결과출력폼.P합계표시(ck소계.Checked, False, "합계", 0, False, 1, ck소계만출력.Checked)
+        iROW = m결과출력폼.fpS.RowCount - 1
+        If rd매출.Checked = True AndAlso m결과출력폼.pos체크("寃黠용구분", True) > -1 And m결과출력폼.pos체크("寃黠", True) > -1 And m결과출력폼.pos체크("寃黠이익", True) > -1 Then
             Dim mDIM, mNUM As Decimal
-            mDIM = drVAL(uhu.fpS.Cells(iROW, uhu.pos("寃黠", True)).Text, True)
-            mNUM = drVAL(uhu.fpS.Cells(iROW, uhu.pos("寃黠이익", True)).Text, True)
+            mDIM = drVAL(m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("寃黠", True)).Text, True)
+            mNUM = drVAL(m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("寃黠이익", True)).Text, True)
             If mDIM <> 0 Then
-                uhu.fpS.Cells(iROW, uhu.pos("매출이익계", True)).Text = TRA(mNUM / ABS(mDIM) * 100, "0.0", chrD, -1, -1)
+                m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("매출이익계", True)).Text = TRA(mNUM / ABS(mDIM) * 100, "0.0", chrD, -1, -1)
             Else
-                uhu.fpS.Cells(iROW, uhu.pos("매출이익계", True)).Text = TRA(0, "이익계산불가 0", chrD, -1, -1)
+                m결과출력폼.fpS.Cells(iROW, m결과출력폼.pos("매출이익계", True)).Text = TRA(0, "이익계산불가 0", chrD, -1, -1)
             End If
         End If
         If config.xTEST = False Then
-            uhu.fpS.ColumnCount = mFRM ' 뒤에소팅위해 실제필드 뒤에 기본 1, 순이익, 합계/평균위한필드 3개 추가
+            m결과출력폼.fpS.ColumnCount = mFRM ' 뒤에소팅위해 실제필드 뒤에 기본 1, 순이익, 합계/평균위한필드 3개 추가
         End If
 
         Dim mFIELDs As String
         If rd매입.Checked = True Then
-            For mFIELD = 0 To uhu.spFIELD.GetUpperBound(0)
-                mFIELDs = uhu.spFIELD(mFIELD, 0)
+            For mFIELD = 0 To m결과출력폼.spFIELD.GetUpperBound(0)
+                mFIELDs = m결과출력폼.spFIELD(mFIELD, 0)
                 Select Case mFIELDs
                     Case "가로2345합계"
                     Case "1"
                     Case "1H"
                     Case Else
-                        uhu.fpS.ColumnHeader.Cells(0, mFIELD).Text = STRT(uhu.fpS.ColumnHeader.Cells(0, mFIELD).Text, "(", ">")
-                        uhu.fpS.ColumnHeader.Cells(0, mFIELD).Text = STRT(uhu.fpS.ColumnHeader.Cells(0, mFIELD).Text, "(", ")")
+                        m결과출력폼.fpS.ColumnHeader.Cells(0, mFIELD).Text = STRT(m결과출력폼.fpS.ColumnHeader.Cells(0, mFIELD).Text, "(", ">")
+                        m결과출력폼.fpS.ColumnHeader.Cells(0, mFIELD).Text = STRT(m결과출력폼.fpS.ColumnHeader.Cells(0, mFIELD).Text, "(", ")")
                 End Select
             Next
         End If

@@ -89,10 +89,10 @@ Partial Public Class GURDAY
     ''' </summary>
     Dim mySensu, proind As Integer
     ''' <summary>
-    ''' uhc and uhd are Strings, not Dates, so any date comparison made with them follows
+    ''' m기간시작일 and m기간종료일 are Strings, not Dates, so any date comparison made with them follows
     ''' their text format.
     ''' </summary>
-    Dim uhc, uhd As String
+    Dim m기간시작일, m기간종료일 As String
     Dim myKind As Integer
 
     Dim mSujurate As String
@@ -112,7 +112,7 @@ Partial Public Class GURDAY
     ''' <summary>
     ''' System.Array has no element type, so reading its elements gives Object values.
     ''' </summary>
-    Dim uht As Array
+    Dim m양식배열 As Array
     Dim dataPrint As frmPRINT '거래현항
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
