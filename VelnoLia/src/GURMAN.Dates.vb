@@ -11,7 +11,7 @@ Partial Public Class GURMAN
     ''' ck옵션_CheckedChanged walks this array and recolours each entry through late binding, so every element must
     ''' expose Checked and ForeColor.
     ''' </summary>
-    Dim unr() As Object
+    Dim m옵션체크목록() As Object
 
     ''' <summary>
     ''' Integer counters, each reset by one period of F누적방초기화: uqy by "1", urb by "2", uqz by "3",
@@ -194,7 +194,7 @@ Partial Public Class GURMAN
                 usp = 0
 
                 ure = 0
-                urd = 0
+                m잔액 = 0
 
                 uqy = 0
                 ' A fresh list is assigned, so the period starts with no entries.
@@ -485,13 +485,13 @@ Partial Public Class GURMAN
         If 입력금지상태() Then Exit Sub
         If uoe = False Then Exit Sub
         Dim li As Integer
-        ' Every entry in unr is recoloured, not just the sender: ticked boxes become blue and
+        ' Every entry in m옵션체크목록 is recoloured, not just the sender: ticked boxes become blue and
         ' unticked ones black after any single change.
-        For li = 0 To unr.Length - 1
-            If unr(li).Checked Then
-                unr(li).ForeColor = System.Drawing.Color.Blue
+        For li = 0 To m옵션체크목록.Length - 1
+            If m옵션체크목록(li).Checked Then
+                m옵션체크목록(li).ForeColor = System.Drawing.Color.Blue
             Else
-                unr(li).ForeColor = System.Drawing.Color.Black
+                m옵션체크목록(li).ForeColor = System.Drawing.Color.Black
             End If
         Next
     End Sub

@@ -158,7 +158,7 @@ Partial Public Class GURMAN
             End Select
         Next k
         ' Opening balances are computed only for uod and uoc, so l(2) stays zero. The third
-        ' period's last row uses urd instead.
+        ' period's last row uses m잔액 instead.
         d = New String() {uod, uoc}
         For k = 0 To 1 : e = New DataTable
             c = New OleDbDataAdapter("1745514" & drLEFT(d(k), 2) & "1745554" & mCust, b) : c.Fill(e)
@@ -173,7 +173,7 @@ Partial Public Class GURMAN
         ' Rows follow the order g, h, l for each period in turn.
         uzo(1, 2) = TRG(g(0), xxPICGUM, "1745602") : uzo(2, 2) = TRG(h(0), xxPICGUM, "1745608") : uzo(3, 2) = TRG(l(0), xxPICGUM, "1745614")
         uzo(4, 2) = TRG(g(1), xxPICGUM, "1745620") : uzo(5, 2) = TRG(h(1), xxPICGUM, "1745626") : uzo(6, 2) = TRG(l(1), xxPICGUM, "1745632")
-        uzo(7, 2) = TRG(g(2), xxPICGUM, "1745638") : uzo(8, 2) = TRG(h(2), xxPICGUM, "1745644") : uzo(9, 2) = TRG(urd, xxPICGUM, "1745650")
+        uzo(7, 2) = TRG(g(2), xxPICGUM, "1745638") : uzo(8, 2) = TRG(h(2), xxPICGUM, "1745644") : uzo(9, 2) = TRG(m잔액, xxPICGUM, "1745650")
         ' The 13 new rows are laid out as a title at k, nine value rows at k+1 to k+9, a two-row
         ' merged cell at k+10 and k+11, and a footer at k+12.
         k = a.RowCount : a.RowCount += 13 : a.Cells(k, 0).ColumnSpan = a.ColumnCount

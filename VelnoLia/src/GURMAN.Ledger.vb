@@ -10,10 +10,10 @@ Partial Public Class GURMAN
 	
     ''' <summary>
     ''' Builds the ledger on sp from the rows of uzn in one forward pass, keeping running totals in
-    ''' form-level fields that must already hold their starting values. urd is the balance written
-    ''' on each row. urp, uwc and uwa add up amounts on the side that raises urd, and urq, uwd and
-    ''' uwb add up the side that lowers it. uwa and uwb are cleared at each group break, while uwc
-    ''' and uwd run to the end. urg is a separate balance that also takes in rows after the period
+    ''' form-level fields that must already hold their starting values. m잔액 is the balance written
+    ''' on each row. urp, m누계증가 and m소계증가 add up amounts on the side that raises m잔액, and urq, m누계감소 and
+    ''' m소계감소 add up the side that lowers it. m소계증가 and m소계감소 are cleared at each group break, while m누계증가
+    ''' and m누계감소 run to the end. m총잔액 is a separate balance that also takes in rows after the period
     ''' end.
     ''' </summary>
     Private Sub F원장작성(ByVal sp As FarPoint.Win.Spread.SheetView)
@@ -43,7 +43,7 @@ Partial Public Class GURMAN
             sp.RowCount = 0
             ' With no rows at all, the sheet gets only the carryover line. uqw(1) plus uro gives
             ' the opening balance; a positive total is seeded into urj and urp, otherwise its
-            ' negation goes into urk and urq. Example: uqw(1)=100 and uro=-300 give urd=-200, so
+            ' negation goes into urk and urq. Example: uqw(1)=100 and uro=-300 give m잔액=-200, so
             ' urk=urq=200.
             If uzn.Rows.Count = 0 Then
                 '이월이 있을때 이월잔액보관-------------------------------------
@@ -53,21 +53,21 @@ Partial Public Class GURMAN
                 sp.Cells(irow, uzp.pos(StringTable.Read(1729792), True)).Text = StringTable.Read(1729800)
 
                 '전-전기잔액 : uqw(1)
-                urh = uqw(1)            'urf=전기이월잔액= 위치잔액+할인잔액, urg=총잔액
+                urh = uqw(1)            'urf=전기이월잔액= 위치잔액+할인잔액, m총잔액=총잔액
 
                 If (urh + uro) > 0 Then
-                    urd = urh + uro
-                    urj = urd
-                    urp = urd
+                    m잔액 = urh + uro
+                    urj = m잔액
+                    urp = m잔액
                 Else
-                    urd = urh + uro
-                    urk = urd * -1
-                    urq = urd * -1
+                    m잔액 = urh + uro
+                    urk = m잔액 * -1
+                    urq = m잔액 * -1
                 End If
-                ' urg starts from the same opening balance, so later postings, including those
+                ' m총잔액 starts from the same opening balance, so later postings, including those
                 ' after the period, build on it.
-                urg = urd
-                sp.Cells(irow, uzp.pos(StringTable.Read(1729812), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1729820))
+                m총잔액 = m잔액
+                sp.Cells(irow, uzp.pos(StringTable.Read(1729812), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1729820))
             End If
 
             ' j starts at 0 and normally advances by one at the bottom; the grouping loop can move
@@ -87,18 +87,18 @@ Partial Public Class GURMAN
 
                         urh = uqw(1)
                         If (urh + uro) > 0 Then
-                            urd = urh + uro
-                            urj = urd
-                            urp = urd
+                            m잔액 = urh + uro
+                            urj = m잔액
+                            urp = m잔액
 
                         Else
-                            urd = urh + uro
-                            urk = urd * -1
-                            urq = urd * -1
+                            m잔액 = urh + uro
+                            urk = m잔액 * -1
+                            urq = m잔액 * -1
 
                         End If
-                        urg = urd
-                        sp.Cells(irow, uzp.pos(StringTable.Read(1729864), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1729872))
+                        m총잔액 = m잔액
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1729864), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1729872))
                         uqq = StringTable.Read(1729878)
                     End If
                     ' uqt is reset here so the date cell of the next written row is compared
@@ -109,8 +109,8 @@ Partial Public Class GURMAN
                 '-------------------------------------------------------------------------
                 F레코드읽기(j)
                 ' Emits two subtotal rows when an in-range row starts a new prefix. The first
-                ' shows uwa and uwb accumulated since the previous break; the second shows the
-                ' running uwc, uwd and urd. Only uwa and uwb are cleared, and the break is written
+                ' shows m소계증가 and m소계감소 accumulated since the previous break; the second shows the
+                ' running m누계증가, m누계감소 and m잔액. Only m소계증가 and m소계감소 are cleared, and the break is written
                 ' before the new row's own amounts are posted.
                 If uqu <> util.drLEFT(upr, 5) And util.YEAR4(upr) >= util.YEAR4(uos) And util.YEAR4(upr) <= util.YEAR4(uot) Then
                     sp.RowCount += 1
@@ -118,33 +118,33 @@ Partial Public Class GURMAN
 
                     sp.Cells(irow, 0, irow, sp.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Drawing.Color.Black, 1, False, True, False, False)
                     sp.Cells(irow, uzp.pos(StringTable.Read(1729894), True)).Text = StringTable.Read(1729902)
-                    sp.Cells(irow, uzp.pos(StringTable.Read(1729914), True)).Text = util.TRG(uwa, config.xxPICGUM, StringTable.Read(1729922))
-                    sp.Cells(irow, uzp.pos(StringTable.Read(1729928), True)).Text = util.TRG(uwb, config.xxPICGUM, StringTable.Read(1729936))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729914), True)).Text = util.TRG(m소계증가, config.xxPICGUM, StringTable.Read(1729922))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729928), True)).Text = util.TRG(m소계감소, config.xxPICGUM, StringTable.Read(1729936))
                     sp.RowCount += 1
                     irow = sp.RowCount - 1
 
                     sp.Cells(irow, uzp.pos(StringTable.Read(1729942), True)).Text = StringTable.Read(1729950)
-                    sp.Cells(irow, uzp.pos(StringTable.Read(1729962), True)).Text = util.TRG(uwc, config.xxPICGUM, StringTable.Read(1729970))
-                    sp.Cells(irow, uzp.pos(StringTable.Read(1729976), True)).Text = util.TRG(uwd, config.xxPICGUM, StringTable.Read(1729984))
-                    sp.Cells(irow, uzp.pos(StringTable.Read(1729990), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1729998))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729962), True)).Text = util.TRG(m누계증가, config.xxPICGUM, StringTable.Read(1729970))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729976), True)).Text = util.TRG(m누계감소, config.xxPICGUM, StringTable.Read(1729984))
+                    sp.Cells(irow, uzp.pos(StringTable.Read(1729990), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1729998))
 
                     uqu = util.drLEFT(upr, 5)
-                    uwa = 0
-                    uwb = 0
+                    m소계증가 = 0
+                    m소계감소 = 0
                 End If
                 ' Rows past the end bound are never displayed, but their amounts still go into
-                ' urg, so urg ends as a balance reaching beyond the period while urd stops at its
+                ' m총잔액, so m총잔액 ends as a balance reaching beyond the period while m잔액 stops at its
                 ' end.
                 If util.YEAR4(upr) > util.YEAR4(uot) Then
-                    ' Nothing is posted to urg when both upw and upx equal mCust; when only upw
+                    ' Nothing is posted to m총잔액 when both upw and upx equal mCust; when only upw
                     ' matches, DAECHAF is used with upx, otherwise DAECHAF2. The same three-way
                     ' choice recurs in several branches.
                     If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
                     Else
                         If mCust = upw Then
-                            urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                            m총잔액 += MainUt.DAECHAF(upv, upx, uqd, uqe)
                         Else
-                            urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                            m총잔액 += MainUt.DAECHAF2(upv, uqd, uqe)
                         End If
                     End If
                 End If
@@ -170,9 +170,9 @@ Partial Public Class GURMAN
                         If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
                         Else
                             If mCust = upw Then
-                                urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                                m총잔액 += MainUt.DAECHAF(upv, upx, uqd, uqe)
                             Else
-                                urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                                m총잔액 += MainUt.DAECHAF2(upv, uqd, uqe)
                             End If
                         End If
                         dCHA1 = uqd
@@ -181,19 +181,19 @@ Partial Public Class GURMAN
                         uqg = util.StrIF(uqe > 0, util.TRA(uqe, StringTable.Read(1730048), StringTable.Read(1730074), -1, -1), "") + _
                         StringTable.Read(1730080) + util.TRIM(uwh) + _
                         StringTable.Read(1730086) + ups
-                        ' Types 29 and 30 always post to urg through DAECHAF, whichever side mCust
+                        ' Types 29 and 30 always post to m총잔액 through DAECHAF, whichever side mCust
                         ' is on.
-                        urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                        m총잔액 += MainUt.DAECHAF(upv, upx, uqd, uqe)
                         dCHA1 = uqd
                         dCHA2 = uqe
                     ElseIf upv = 5 Or upv = 6 Or upv = 9 Then
                         uqg = ups
-                        urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                        m총잔액 += MainUt.DAECHAF(upv, upx, uqd, uqe)
                         dCHA1 = uqd
                         dCHA2 = uqe
                     ElseIf upv = 7 Or upv = 8 Then
                         uqg = MainUt.BISTR(uqa, 5, 0, "") + StringTable.Read(1730092) + ups
-                        urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                        m총잔액 += MainUt.DAECHAF(upv, upx, uqd, uqe)
                         dCHA1 = uqd
                         dCHA2 = uqe
                     ElseIf upv = 28 Or upv = 31 Then               '외상매출,외상매출 반품
@@ -201,9 +201,9 @@ Partial Public Class GURMAN
                         If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
                         Else
                             If mCust = upw Then
-                                urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                                m총잔액 += MainUt.DAECHAF(upv, upx, uqd, uqe)
                             Else
-                                urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                                m총잔액 += MainUt.DAECHAF2(upv, uqd, uqe)
                             End If
                         End If
                         dCHA1 = uqd
@@ -211,7 +211,7 @@ Partial Public Class GURMAN
                     Else
                         ' Any other type is grouped: consecutive rows with equal upr, upy, upv,
                         ' upw and upx become one sheet row whose dCHA1 and dCHA2 are the sums of
-                        ' their uqd and uqe, while each row still posts to urg separately.
+                        ' their uqd and uqe, while each row still posts to m총잔액 separately.
                         JAKUM1 = upr
                         JAKUM2 = upy
                         iPHS = upv
@@ -235,9 +235,9 @@ Partial Public Class GURMAN
                             If mCust = upw And mCust = upx Then 'mCust : 거래처코드 위치
                             Else
                                 If mCust = upw Then
-                                    urg += MainUt.DAECHAF(upv, upx, uqd, uqe)
+                                    m총잔액 += MainUt.DAECHAF(upv, upx, uqd, uqe)
                                 Else
-                                    urg += MainUt.DAECHAF2(upv, uqd, uqe)
+                                    m총잔액 += MainUt.DAECHAF2(upv, uqd, uqe)
                                 End If
                             End If
                             dCHA1 += uqd
@@ -300,79 +300,79 @@ Partial Public Class GURMAN
 
                     ' The branches are tried in order and the first match wins, so a type listed
                     ' in two conditions is handled by the earlier one. Here the amount goes to
-                    ' both sides, leaving urd unchanged.
+                    ' both sides, leaving m잔액 unchanged.
                     If upv = 1 Or upv = 2 Or upv = 7 Or upv = 27 Or ((upv = 22 Or upv = 23) And mCust = upw) Then
                         urp = urp + (dCHA1 + dCHA2)
                         urq = urq + (dCHA1 + dCHA2)
-                        uwc = uwc + (dCHA1 + dCHA2)
-                        uwd = uwd + (dCHA1 + dCHA2)
-                        uwa = uwa + (dCHA1 + dCHA2)
-                        uwb = uwb + (dCHA1 + dCHA2)
+                        m누계증가 = m누계증가 + (dCHA1 + dCHA2)
+                        m누계감소 = m누계감소 + (dCHA1 + dCHA2)
+                        m소계증가 = m소계증가 + (dCHA1 + dCHA2)
+                        m소계감소 = m소계감소 + (dCHA1 + dCHA2)
 
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730180), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730188))
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730194), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730202))
-                        sp.Cells(irow, uzp.pos(StringTable.Read(1730208), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730216))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730208), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730216))
                     ElseIf (upv = 11 Or upv = 12) And mCust = upw And mCust = upx Then
                         urp = urp + uqd
-                        uwc = uwc + uqd
-                        uwa = uwa + uqd
+                        m누계증가 = m누계증가 + uqd
+                        m소계증가 = m소계증가 + uqd
                         urq += uqd + uqe                              '할인이 있는 입고
-                        uwd += uqd + uqe
-                        uwb += uqd + uqe
+                        m누계감소 += uqd + uqe
+                        m소계감소 += uqd + uqe
 
 
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730222), True)).Text = util.TRG(uqd, config.xxPICGUM, StringTable.Read(1730230))
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730236), True)).Text = util.TRG(uqd + uqe, config.xxPICGUM, StringTable.Read(1730244))
-                        sp.Cells(irow, uzp.pos(StringTable.Read(1730250), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730258))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730250), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730258))
                     ElseIf (upv = 12 Or upv = 28) And mCust = upw Or upv = 11 And mCust <> upw Or upv = 29 Then
-                        urd += uqd
+                        m잔액 += uqd
                         urp += uqd
-                        uwc += uqd
-                        uwa += uqd
+                        m누계증가 += uqd
+                        m소계증가 += uqd
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730264), True)).Text = util.TRG(uqd, config.xxPICGUM, StringTable.Read(1730272))
 
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730278), True)).Text = ""
-                        sp.Cells(irow, uzp.pos(StringTable.Read(1730286), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730294))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730286), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730294))
                     ElseIf upv = 3 Or upv = 6 Or (upv = 24 And config.cfgFWORK = 31) Or (upv = 22 And mCust <> upw) Or (upv = 31 And mCust <> upw) Then
-                        urd = urd + (dCHA1 + dCHA2)
+                        m잔액 = m잔액 + (dCHA1 + dCHA2)
                         urp = urp + (dCHA1 + dCHA2)
 
-                        uwc = uwc + (dCHA1 + dCHA2)
-                        uwa = uwa + (dCHA1 + dCHA2)
+                        m누계증가 = m누계증가 + (dCHA1 + dCHA2)
+                        m소계증가 = m소계증가 + (dCHA1 + dCHA2)
 
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730300), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730308))
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730314), True)).Text = ""
-                        sp.Cells(irow, uzp.pos(StringTable.Read(1730322), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730330))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730322), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730330))
                     ElseIf upv = 9 Then
-                        urd = urd + (dCHA1 + dCHA2)
+                        m잔액 = m잔액 + (dCHA1 + dCHA2)
                         If dCHA1 + dCHA2 > 0 Then
                             urp = urp + (dCHA1 + dCHA2)
-                            uwc = uwc + (dCHA1 + dCHA2)
-                            uwa = uwa + (dCHA1 + dCHA2)
+                            m누계증가 = m누계증가 + (dCHA1 + dCHA2)
+                            m소계증가 = m소계증가 + (dCHA1 + dCHA2)
 
                             sp.Cells(irow, uzp.pos(StringTable.Read(1730336), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730344))
                             sp.Cells(irow, uzp.pos(StringTable.Read(1730350), True)).Text = ""
-                            sp.Cells(irow, uzp.pos(StringTable.Read(1730358), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730366))
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730358), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730366))
                         Else
                             urq += ((dCHA1 + dCHA2) * -1)
-                            uwd += ((dCHA1 + dCHA2) * -1)
-                            uwb += ((dCHA1 + dCHA2) * -1)
+                            m누계감소 += ((dCHA1 + dCHA2) * -1)
+                            m소계감소 += ((dCHA1 + dCHA2) * -1)
 
                             sp.Cells(irow, uzp.pos(StringTable.Read(1730372), True)).Text = ""
                             sp.Cells(irow, uzp.pos(StringTable.Read(1730380), True)).Text = util.TRG((dCHA1 + dCHA2) * -1, config.xxPICGUM, StringTable.Read(1730388))
-                            sp.Cells(irow, uzp.pos(StringTable.Read(1730394), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730402))
+                            sp.Cells(irow, uzp.pos(StringTable.Read(1730394), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730402))
                         End If
                     ElseIf (upv = 11 Or upv = 12) And (mCust = upw And mCust = upx) Then
                         urp = urp + (dCHA1 + dCHA2)
-                        uwc = uwc + (dCHA1 + dCHA2)
-                        uwa = uwa + (dCHA1 + dCHA2)
+                        m누계증가 = m누계증가 + (dCHA1 + dCHA2)
+                        m소계증가 = m소계증가 + (dCHA1 + dCHA2)
                         urq = urq + (dCHA1 + dCHA2)
-                        uwd = uwd + (dCHA1 + dCHA2)
-                        uwb = uwb + (dCHA1 + dCHA2)
+                        m누계감소 = m누계감소 + (dCHA1 + dCHA2)
+                        m소계감소 = m소계감소 + (dCHA1 + dCHA2)
 
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730408), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730416))
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730422), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730430))
-                        sp.Cells(irow, uzp.pos(StringTable.Read(1730436), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730444))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730436), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730444))
                     ElseIf upv = 4 _
                         Or upv = 5 _
                         Or (upv = 11 And mCust = upw) _
@@ -383,16 +383,16 @@ Partial Public Class GURMAN
                         Or ((upv = 16 Or upv = 20) And config.svHAJO_JAN = 1 And mCust = upw) _
                         Or (upv = 23 And mCust <> upw) Then
                         ' In the condition above, types 16 and 20 count only when
-                        ' config.svHAJO_JAN is 1 and mCust is upw. The summed amount lowers urd
+                        ' config.svHAJO_JAN is 1 and mCust is upw. The summed amount lowers m잔액
                         ' and is added to the lowering side.
-                        urd = urd - (dCHA1 + dCHA2)
+                        m잔액 = m잔액 - (dCHA1 + dCHA2)
                         urq = urq + (dCHA1 + dCHA2)
-                        uwd = uwd + (dCHA1 + dCHA2)
-                        uwb = uwb + (dCHA1 + dCHA2)
+                        m누계감소 = m누계감소 + (dCHA1 + dCHA2)
+                        m소계감소 = m소계감소 + (dCHA1 + dCHA2)
 
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730450), True)).Text = ""
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730458), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730466))
-                        sp.Cells(irow, uzp.pos(StringTable.Read(1730472), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730480))
+                        sp.Cells(irow, uzp.pos(StringTable.Read(1730472), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730480))
                     End If
                 End If
                 ' Moves past the row just handled; after a group, j was left on its last row, so
@@ -402,20 +402,20 @@ Partial Public Class GURMAN
 
             ' 총 누계
             sp.RowCount += 1
-            ' The closing rows use the subtotal layout. The first shows uwa and uwb, which hold
-            ' only the amounts posted since the last break; the second shows the period totals uwc
-            ' and uwd with the final urd.
+            ' The closing rows use the subtotal layout. The first shows m소계증가 and m소계감소, which hold
+            ' only the amounts posted since the last break; the second shows the period totals m누계증가
+            ' and m누계감소 with the final m잔액.
             irow = sp.RowCount - 1
             sp.Cells(irow, 0, irow, sp.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Drawing.Color.Black, 1, False, True, False, False)
             sp.Cells(irow, uzp.pos(StringTable.Read(1730486), True)).Text = StringTable.Read(1730494)
-            sp.Cells(irow, uzp.pos(StringTable.Read(1730506), True)).Text = util.TRG(uwa, config.xxPICGUM, StringTable.Read(1730514))
-            sp.Cells(irow, uzp.pos(StringTable.Read(1730520), True)).Text = util.TRG(uwb, config.xxPICGUM, StringTable.Read(1730528))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730506), True)).Text = util.TRG(m소계증가, config.xxPICGUM, StringTable.Read(1730514))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730520), True)).Text = util.TRG(m소계감소, config.xxPICGUM, StringTable.Read(1730528))
             sp.RowCount += 1
             irow = sp.RowCount - 1
             sp.Cells(irow, uzp.pos(StringTable.Read(1730534), True)).Text = StringTable.Read(1730542)
-            sp.Cells(irow, uzp.pos(StringTable.Read(1730554), True)).Text = util.TRG(uwc, config.xxPICGUM, StringTable.Read(1730562))
-            sp.Cells(irow, uzp.pos(StringTable.Read(1730568), True)).Text = util.TRG(uwd, config.xxPICGUM, StringTable.Read(1730576))
-            sp.Cells(irow, uzp.pos(StringTable.Read(1730582), True)).Text = util.TRG(urd, config.xxPICGUM, StringTable.Read(1730590))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730554), True)).Text = util.TRG(m누계증가, config.xxPICGUM, StringTable.Read(1730562))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730568), True)).Text = util.TRG(m누계감소, config.xxPICGUM, StringTable.Read(1730576))
+            sp.Cells(irow, uzp.pos(StringTable.Read(1730582), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730590))
 
             ' The footer line is added only if at least one option is ticked; its pieces are
             ' concatenated in a fixed order into a single cell.
@@ -427,9 +427,9 @@ Partial Public Class GURMAN
 
                 Dim s As String = ""
                 If ck현재잔액표시.Checked Then
-                    ' urg, not urd, is shown here, so the figure includes amounts posted after the
+                    ' m총잔액, not m잔액, is shown here, so the figure includes amounts posted after the
                     ' period end.
-                    s = s + util.ASPACE(StringTable.Read(1730596), 20) & util.TRG(urg, config.xxPICGUM, StringTable.Read(1730610)) & StringTable.Read(1730616)
+                    s = s + util.ASPACE(StringTable.Read(1730596), 20) & util.TRG(m총잔액, config.xxPICGUM, StringTable.Read(1730610)) & StringTable.Read(1730616)
                 End If
                 If ck계좌번호.Checked Then
                     s = s + VatUtil.sv공급자대체(StringTable.Read(1730630), "", "", False, 0) & StringTable.Read(1730652)

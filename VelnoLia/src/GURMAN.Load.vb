@@ -65,7 +65,7 @@ Partial Public Class GURMAN
         ' In a single-line If, both statements after Else run only when cfgFCOLOR is not 0, so the
         ' button colours are left untouched when the system colour is used.
         If cfgFCOLOR = 0 Then Me.BackColor = SystemColors.Control Else Me.BackColor = cfg메뉴바탕색 : F버튼색상처리(Me.BackColor, bt거래처, bt복수거래처선택, bt인쇄, bt양식변경, bt종료)
-        unr = New Object() {ck현금거래내역표시, ck현재잔액표시, ck견적내역, ck발수주내역, ck거래있는곳만, ck소계잔액표시, ck관리코드, ck한건소계표시, ck건별소계, ck단위인쇄, ck3개월거래집계, ck부품전표인쇄, ck반품상대위치, ck건계라인에대표비고인쇄, ck수신처검색, ck발신처검색, ck거래광고문, ck계좌번호, ckAS내역인쇄, ck셋트입출고제품만인쇄, ck소계색상표시, ck회계거래처자동회계용, ck팩스, ck주소, ck이메일, ck휴대폰, ck전화번호, ck담당, ck내부코드, ck품목별집계, ck상호타이틀}
+        m옵션체크목록 = New Object() {ck현금거래내역표시, ck현재잔액표시, ck견적내역, ck발수주내역, ck거래있는곳만, ck소계잔액표시, ck관리코드, ck한건소계표시, ck건별소계, ck단위인쇄, ck3개월거래집계, ck부품전표인쇄, ck반품상대위치, ck건계라인에대표비고인쇄, ck수신처검색, ck발신처검색, ck거래광고문, ck계좌번호, ckAS내역인쇄, ck셋트입출고제품만인쇄, ck소계색상표시, ck회계거래처자동회계용, ck팩스, ck주소, ck이메일, ck휴대폰, ck전화번호, ck담당, ck내부코드, ck품목별집계, ck상호타이틀}
         ' The lists are filled before the saved indexes are applied below, because the range
         ' checks there use Items.Count.
         cb소계출력.DataSource = {"처리천자(1)", "더블천자(2)", "작은(1/2)천자", "작은(1/4)천자"}

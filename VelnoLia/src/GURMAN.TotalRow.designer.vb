@@ -230,7 +230,7 @@ Partial Public Class GURMAN
         End If
 
         ''''' TOTALS FOR FINANS.PLASMAN.
-        If uxk + uxl + uxm + uxn + uxo + uxp + uxq + uxr + uxs + uxt + uxu + uxv + uxw + uxx + uxy + uxz + uya + uyb + uyc + uyd + uye + uyf + uyg + uyh + uyi + uyj <> 0 Then a.RowCount = a.RowCount + 1 : r = a.RowCount - 1 : a.Cells(r, uzp.pos("XDEP", True)).Text = util.TRG(urd, config.xxPICGUM)
+        If uxk + uxl + uxm + uxn + uxo + uxp + uxq + uxr + uxs + uxt + uxu + uxv + uxw + uxx + uxy + uxz + uya + uyb + uyc + uyd + uye + uyf + uyg + uyh + uyi + uyj <> 0 Then a.RowCount = a.RowCount + 1 : r = a.RowCount - 1 : a.Cells(r, uzp.pos("XDEP", True)).Text = util.TRG(m잔액, config.xxPICGUM)
 
         uwk = 0
         uwl = 0

@@ -13,11 +13,11 @@ Partial Public Class GURMAN
     ''' </summary>
     Dim uos, uot As String, upr As String, upv, upw, upx As Integer, uqa, uqd, uqe As Decimal, uqt As String, uqw() As Decimal
     ''' <summary>
-    ''' urp and urq collect the two sides of the period totals, urd is the running balance opened
-    ''' from uqw(1) plus uro, and urg is the current balance; urj and urk are subtracted from urp
+    ''' urp and urq collect the two sides of the period totals, m잔액 is the running balance opened
+    ''' from uqw(1) plus uro, and m총잔액 is the current balance; urj and urk are subtracted from urp
     ''' and urq in the totals row.
     ''' </summary>
-    Dim urd As Decimal, urg As Decimal, urh As Decimal, uri As Decimal, urj As Decimal, urk As Decimal, uro As Decimal, urp As Decimal, urq As Decimal
+    Dim m잔액 As Decimal, m총잔액 As Decimal, urh As Decimal, uri As Decimal, urj As Decimal, urk As Decimal, uro As Decimal, urp As Decimal, urq As Decimal
     ''' <summary>
     ''' Each transaction type keeps an amount, a count and a summed uqa in the uw*, ux* and uy*
     ''' groups; from type 19 on the letters shift one step, so type 19 uses uxa, uya and uza.
@@ -51,11 +51,11 @@ Partial Public Class GURMAN
                 dr = .RowCount - 1
                 .Cells(dr, uzp.pos("日付", True)).Text = uos
                 .Cells(dr, uzp.pos("摘要", True)).Text = "繰 越"
-                ' Opening balance is opening cash plus uro: uqw(1) = 50 and uro = 100 give urd =
-                ' 150, and urg starts at the same 150.
-                urh = uqw(1) : urd = urh + uro
-                urg = urd
-                .Cells(dr, uzp.pos("金額", True)).Text = util.TRG(urd, xxPICGUM)
+                ' Opening balance is opening cash plus uro: uqw(1) = 50 and uro = 100 give m잔액 =
+                ' 150, and m총잔액 starts at the same 150.
+                urh = uqw(1) : m잔액 = urh + uro
+                m총잔액 = m잔액
+                .Cells(dr, uzp.pos("金額", True)).Text = util.TRG(m잔액, xxPICGUM)
             End If
             For i = 0 To uzn.Rows.Count - 1
                 If i = 0 Then
@@ -63,9 +63,9 @@ Partial Public Class GURMAN
                     dr = .RowCount - 1
                     .Cells(dr, uzp.pos("日付", True)).Text = uos
                     .Cells(dr, uzp.pos("摘要", True)).Text = "繰 越"
-                    urh = uqw(1) : urd = urh + uro
-                    urg = urd
-                    .Cells(dr, uzp.pos("金額", True)).Text = util.TRG(urd, xxPICGUM)
+                    urh = uqw(1) : m잔액 = urh + uro
+                    m총잔액 = m잔액
+                    .Cells(dr, uzp.pos("金額", True)).Text = util.TRG(m잔액, xxPICGUM)
                 End If
                 ' Everything below reads upr, upv, upw, upx, uqa, uqd and uqe, so these must
                 ' describe row i after this call.
@@ -76,9 +76,9 @@ Partial Public Class GURMAN
                 If util.YEAR4(upr) >= util.YEAR4(util.drLEFT(uos, 2)) Then
                     If mCust = upw And mCust = upx Then
                     ElseIf mCust = upw Then
-                        urg += DAECHAF(upv, upx, uqd, uqe)
+                        m총잔액 += DAECHAF(upv, upx, uqd, uqe)
                     Else
-                        urg += DAECHAF2(upv, uqd, uqe)
+                        m총잔액 += DAECHAF2(upv, uqd, uqe)
                     End If
                 End If
                 ' Only records whose YEAR4 value lies within uos..uot get date rows and period
@@ -101,14 +101,14 @@ Partial Public Class GURMAN
                         If uor = 2 Then uqt = upr Else uqt = util.drLEFT(upr, 5)
                     End If
                     ' Each branch adds the record to its type's amount, count and uqa buckets,
-                    ' then moves urd and urp or urq; type codes not listed only affect the date
+                    ' then moves m잔액 and urp or urq; type codes not listed only affect the date
                     ' row.
                     If upv = 1 Then
                         uwk = uwk + PANVAT(uqd, uqe)
                         uxk = uxk + 1
                         uyk = uyk + uqa
                         ' Types 1 and 2 add the same PANVAT value to urp and urq, so they leave
-                        ' both the net total and urd unchanged.
+                        ' both the net total and m잔액 unchanged.
                         urp = urp + PANVAT(uqd, uqe)
                         urq = urq + PANVAT(uqd, uqe)
                     ElseIf upv = 2 Then
@@ -129,27 +129,27 @@ Partial Public Class GURMAN
                             uxn = uxn + 1
                             uyn = uyn + util.ABS(uqa)
                         End If
-                        urd += uqd + uqe
+                        m잔액 += uqd + uqe
                         urp = urp + PANVAT(uqd, uqe)
                     ElseIf upv = 4 Then
                         uwo = uwo + PANVAT(uqd, uqe)
                         uxo = uxo + 1
                         uyo = uyo + uqa
-                        urd = urd - (uqd + uqe)
+                        m잔액 = m잔액 - (uqd + uqe)
                         urq = urq + PANVAT(uqd, uqe)
                     ElseIf upv = 5 Then
-                        ' Types 5 and 6 move urd by uqd alone, while the side total gets uqd +
+                        ' Types 5 and 6 move m잔액 by uqd alone, while the side total gets uqd +
                         ' uqe.
                         uwr = uwr + uqd + uqe
                         uxr = uxr + 1
                         uyr = uyr + uqa
-                        urd -= uqd
+                        m잔액 -= uqd
                         urq += uqd + uqe
                     ElseIf upv = 6 Then
                         uws = uws + uqd + uqe
                         uxs = uxs + 1
                         uys = uys + uqa
-                        urd += uqd
+                        m잔액 += uqd
                         urp = urp + uqd + uqe
                     ElseIf upv = 7 Then
                         uwx = uwx + uqd + uqe
@@ -159,11 +159,11 @@ Partial Public Class GURMAN
                         urq = urq + uqd + uqe
                     ElseIf upv = 8 Then
                         ' Type 8 shares type 7's buckets uwx, uxx and uyx, but unlike type 7 it
-                        ' lowers urd and adds only to urq.
+                        ' lowers m잔액 and adds only to urq.
                         uwx = uwx + uqd + uqe
                         uxx = uxx + 1
                         uyx = uyx + uqa
-                        urd = urd - (uqd + uqe)
+                        m잔액 = m잔액 - (uqd + uqe)
                         urq = urq + uqd + uqe
                     ElseIf upv = 9 Then
                         uwt = uwt + uqd + uqe
@@ -171,18 +171,18 @@ Partial Public Class GURMAN
                         uyt = uyt + uqa
                         ' The side is chosen by the accumulated uwt after adding, not by this
                         ' record's sign. If uwt was 100 and this record is -30, uwt becomes 70, so
-                        ' -30 goes into urp; urd moves by the record either way.
+                        ' -30 goes into urp; m잔액 moves by the record either way.
                         If uwt > 0 Then
-                            urd += uqd + uqe
+                            m잔액 += uqd + uqe
                             urp = urp + uqd + uqe
                         Else
-                            urd += uqd + uqe
+                            m잔액 += uqd + uqe
                             urq += (uqd + uqe) * -1
                         End If
                     ElseIf upv = 11 Then
                         ' When mCust is on both sides, the record lands in both buckets and in urq
-                        ' and urp but leaves urd unchanged. When mCust is only upw it lowers urd,
-                        ' when only upx it raises urd, and on neither side it still raises urd by
+                        ' and urp but leaves m잔액 unchanged. When mCust is only upw it lowers m잔액,
+                        ' when only upx it raises m잔액, and on neither side it still raises m잔액 by
                         ' uqd.
                         If mCust = upw And mCust = upx Then
                             uwv += uqd + uqe
@@ -197,16 +197,16 @@ Partial Public Class GURMAN
                             uwv += uqd + uqe
                             uxv += 1
                             uyv = uyv + uqa
-                            urd = urd - (uqd + uqe)
+                            m잔액 = m잔액 - (uqd + uqe)
                             urq += uqd + uqe
                         ElseIf mCust = upx Then
                             uww = uww + uqd
                             uxw += 1
                             uyw = uyw + uqa
-                            urd += uqd
+                            m잔액 += uqd
                             urp = urp + uqd
                         Else
-                            urd += uqd
+                            m잔액 += uqd
                             urp = urp + uqd
                         End If
                     ElseIf upv = 12 Then
@@ -224,23 +224,23 @@ Partial Public Class GURMAN
                             uww = uww + uqd
                             uxw += 1
                             uyw = uyw + uqa
-                            urd += uqd
+                            m잔액 += uqd
                             urp = urp + uqd
                         ElseIf mCust = upx Then
                             uwv += uqd + uqe
                             uxv += 1
                             uyv = uyv + uqa
-                            urd = urd - (uqd + uqe)
+                            m잔액 = m잔액 - (uqd + uqe)
                             urq += uqd + uqe
                         Else
-                            urd = urd - (uqd + uqe)
+                            m잔액 = m잔액 - (uqd + uqe)
                             urq += uqd + uqe
                         End If
                     ElseIf upv = 16 Or upv = 20 Then
                         uwu = uwu + uqd + uqe
                         uxu = uxu + 1
                         uyu = uyu + uqa
-                        urd = urd - (uqd + uqe)
+                        m잔액 = m잔액 - (uqd + uqe)
                         urq += uqd + uqe
                     ElseIf upv = 17 Then
                         uwy = uwy + uqd - uqe
@@ -249,7 +249,7 @@ Partial Public Class GURMAN
                         ' Types 17, 18 and 26 use uqd - uqe and touch the balance only when
                         ' svFJIJAN is 2; their buckets are filled regardless.
                         If svFJIJAN = 2 Then
-                            urd += uqd - uqe
+                            m잔액 += uqd - uqe
                             urp += uqd - uqe
                         End If
                     ElseIf upv = 18 Then
@@ -257,19 +257,19 @@ Partial Public Class GURMAN
                         uxz = uxz + 1
                         uyz = uyz + uqa
                         If svFJIJAN = 2 Then
-                            urd -= uqd - uqe
+                            m잔액 -= uqd - uqe
                             urq += uqd - uqe
                         End If
                     ElseIf upv = 19 Then
                         uxa = uxa + uqd - uqe
                         uya = uya + 1
                         uza = uza + uqa
-                        ' Type 19 changes urd only when mCust is upw and svFJIJAN is at most 1;
+                        ' Type 19 changes m잔액 only when mCust is upw and svFJIJAN is at most 1;
                         ' for other customers it adds to urp and urq alike, leaving the net
                         ' unchanged.
                         If mCust = upw Then
                             If svFJIJAN <= 1 Then
-                                urd += uqd - uqe
+                                m잔액 += uqd - uqe
                                 urp += uqd - uqe
                             End If
                         Else
@@ -289,7 +289,7 @@ Partial Public Class GURMAN
                         ' Types 22 and 23 always fill their buckets but leave the balance alone
                         ' when mCust is upw.
                         If mCust <> upw Then
-                            urd += uqd + uqe
+                            m잔액 += uqd + uqe
                             urp = urp + PANVAT(uqd, uqe)
                         End If
                     ElseIf upv = 23 Then
@@ -297,7 +297,7 @@ Partial Public Class GURMAN
                         uye += 1
                         uze = uze + uqa
                         If mCust <> upw Then
-                            urd = urd - (uqd + uqe)
+                            m잔액 = m잔액 - (uqd + uqe)
                             urq = urq + PANVAT(uqd, uqe)
                         End If
                     ElseIf upv = 26 Then
@@ -308,10 +308,10 @@ Partial Public Class GURMAN
                             ' The direction follows the sign of upx: a positive value raises the
                             ' balance, and zero or negative lowers it.
                             If upx > 0 Then
-                                urd += uqd - uqe
+                                m잔액 += uqd - uqe
                                 urp += uqd - uqe
                             Else
-                                urd -= uqd - uqe
+                                m잔액 -= uqd - uqe
                                 urq += uqd - uqe
                             End If
                         End If
@@ -322,35 +322,35 @@ Partial Public Class GURMAN
                         ' amount buckets uxg and uxj are signed and can go negative.
                         If mCust = upw Then
                             uxg += uqd
-                            urd += uqd
+                            m잔액 += uqd
                             urp += uqd
                         Else
                             uxg -= uqd
-                            urd -= uqd
+                            m잔액 -= uqd
                             urq += uqd
                         End If
                     ElseIf upv = 29 Then
                         uxh += uqd + uqe
                         uyh += 1
                         uzh = uzh + uqa
-                        urd += uqd + uqe
+                        m잔액 += uqd + uqe
                         urp += uqd + uqe
                     ElseIf upv = 30 Then
                         uxi += uqd + uqe
                         uyi += 1
                         uzi = uzi + uqa
-                        urd -= uqd + uqe
+                        m잔액 -= uqd + uqe
                         urq += uqd + uqe
                     ElseIf upv = 31 Then
                         uyj += 1
                         uzj = uzj + uqa
                         If mCust = upw Then
                             uxj = uxj - uqd
-                            urd -= uqd
+                            m잔액 -= uqd
                             urq += uqd
                         Else
                             uxj += uqd
-                            urd += uqd
+                            m잔액 += uqd
                             urp += uqd
                         End If
                     End If
@@ -372,10 +372,10 @@ Partial Public Class GURMAN
             .RowCount += 1
             dr = .RowCount - 1
             ' Receivable balance is the net total plus uro plus urh: urp 500, urq 200, uro 100 and
-            ' urh 50 give 450. urg is appended only when the checkbox is ticked.
+            ' urh 50 give 450. m총잔액 is appended only when the checkbox is ticked.
             MyX = "売 掛 金 残 高　" + util.TRG(urp - urq + uro + urh, xxPICGUM)
             If ck현재잔액표시.Checked = True Then
-                MyX += "   （ 現残高 " + util.TRG(urg, xxPICGUM)
+                MyX += "   （ 現残高 " + util.TRG(m총잔액, xxPICGUM)
             End If
             .Cells(dr, uzp.pos("Data1", True)).Text = MyX
             .Cells(dr, uzp.pos("Data1", True)).ColumnSpan = .Columns.Count

@@ -247,10 +247,10 @@ Partial Public Class GURMAN
     Private mList2 As ArrayList
     Private mList3 As ArrayList
 
-    Private uwa As Decimal
-    Private uwb As Decimal
-    Private uwc As Decimal
-    Private uwd As Decimal
+    Private m소계증가 As Decimal
+    Private m소계감소 As Decimal
+    Private m누계증가 As Decimal
+    Private m누계감소 As Decimal
 
     Private mFlag04 As Boolean
     Private mFlag05 As Boolean
