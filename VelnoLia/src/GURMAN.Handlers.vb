@@ -105,7 +105,7 @@ Partial Public Class GURMAN
     Private Sub cb소계출력_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb소계출력.SelectedIndexChanged
         uzr = cb소계출력.SelectedIndex + 1
     End Sub
-    Private Sub vav(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb집계합산.SelectedIndexChanged
+    Private Sub cb집계합산_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb집계합산.SelectedIndexChanged
         uzs = cb집계합산.SelectedIndex + 1
     End Sub
     Private Sub tb거래처_GotFocus(ByVal a As System.Object, ByVal b As System.EventArgs) Handles tb거래처.GotFocus
