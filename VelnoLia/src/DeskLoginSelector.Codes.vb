@@ -6,27 +6,27 @@ Partial Public Class DeskLoginSelector
 
     '=======================================================================
     '== 'PRIVATE' 변수 선언부 ==
-    Private fxq As String       '접속문자열(커넥션 문자열)
+    Private s접속문자열 As String       '접속문자열(커넥션 문자열)
     ''' <summary>
     ''' An empty string means success. F루틴_공지 and F루틴_상위공통코드업데이트 reset it to "" before they do any
     ''' work and store a validation or exception message in it. The click handlers read it
     ''' afterwards to choose between showing the message and resetting the screen.
     ''' </summary>
-    Private fxr As String       'sub 메소드로부터 전달되는 메시지
+    Private s처리메시지 As String       'sub 메소드로부터 전달되는 메시지
 
     ''' <summary>
     ''' The grid column positions below are assigned in Fcp전체초기화 only when grid setup is requested.
     ''' The load, update and format-check routines all index cells through them.
     ''' </summary>
-    Private fyl As Integer      '체크박스 위치 1
-    Private fym As Integer      '공지 ID 위치
-    Private fyo As Integer      '시작 위치
-    Private fyq As Integer      '종료 위치
+    Private n체크박스열 As Integer      '체크박스 위치 1
+    Private n공지ID열 As Integer      '공지 ID 위치
+    Private n시작열 As Integer      '시작 위치
+    Private n종료열 As Integer      '종료 위치
     ''' <summary>
     ''' Column count applied to fp1_Sheet1 on reset and whenever a load returns no rows; the header
     ''' writes address indices 0 to 7.
     ''' </summary>
-    Private fyt As Integer      '총 그리드 column 개수
+    Private n그리드열수 As Integer      '총 그리드 column 개수
     '=======================================================================
 
     '=========================================================================
@@ -132,12 +132,12 @@ Partial Public Class DeskLoginSelector
 
             ' Fixed positions: checkbox 0, hidden ID 1, number 2, start date 3, start time 4, end
             ' date 5, end time 6, remark 7.
-            fyl = 0
-            fym = 1
+            n체크박스열 = 0
+            n공지ID열 = 1
             fyn = 2
-            fyo = 3
+            n시작열 = 3
             fyp = 4
-            fyq = 5
+            n종료열 = 5
             fyr = 6
             fys = 7
 
@@ -149,16 +149,16 @@ Partial Public Class DeskLoginSelector
                 ' Setting the row count to zero drops the previous rows before the column count is
                 ' reapplied.
                 Me.fp1_Sheet1.RowCount = 0
-                Me.fp1_Sheet1.ColumnCount = fyt
+                Me.fp1_Sheet1.ColumnCount = n그리드열수
 
                 ' Any exception in these header writes, such as an index at or beyond ColumnCount,
                 ' is swallowed, and the column setup loop below still runs.
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fyl).Text = "선택"
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fym).Text = "공지ID"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n체크박스열).Text = "선택"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n공지ID열).Text = "공지ID"
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, fyn).Text = "번호"
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fyo).Text = "시작일"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n시작열).Text = "시작일"
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, fyp).Text = "시작시간"
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fyq).Text = "종료일"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n종료열).Text = "종료일"
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, fyr).Text = "종료시간"
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, fys).Text = "비고"
 
@@ -171,7 +171,7 @@ Partial Public Class DeskLoginSelector
             For i = 0 To Me.fp1_Sheet1.ColumnCount - 1
 
 
-                If i = fyl Then
+                If i = n체크박스열 Then
                     Me.fp1.ActiveSheet.SetColumnWidth(i, 50)
                 ElseIf i = fyn Then
                     Me.fp1.ActiveSheet.SetColumnWidth(i, 40)
@@ -183,14 +183,14 @@ Partial Public Class DeskLoginSelector
 
                 '=======================================================================
                 '= 헤더 클릭시 정렬허용
-                If i = fyl Then
+                If i = n체크박스열 Then
                     Me.fp1.ActiveSheet.SetColumnAllowAutoSort(i, False)
                 Else
                     Me.fp1.ActiveSheet.SetColumnAllowAutoSort(i, True)
                 End If
                 '= 헤더 클릭시 필터기능 비허용 
                 Me.fp1.ActiveSheet.SetColumnAllowFilter(i, False)
-                If i = fym Then
+                If i = n공지ID열 Then
                     Me.fp1.ActiveSheet.SetColumnVisible(i, False)
                 Else
                     Me.fp1.ActiveSheet.SetColumnVisible(i, True)
@@ -206,7 +206,7 @@ Partial Public Class DeskLoginSelector
     Private Sub rd메인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd메인.Click, rd공지.Click, rd베너.Click
         ' Rebuilds the grid for the newly chosen type. Only when the first tab is active are the
         ' calendar and query refreshed as well.
-        If Me.fyk = False Then Exit Sub
+        If Me.b달력초기화 = False Then Exit Sub
 
         If Me.TabControl1.SelectedIndex = 0 Then
             F초기값설정(True, True)
@@ -220,7 +220,7 @@ Partial Public Class DeskLoginSelector
     ''' count load.
     ''' </summary>
     Private Sub TabControl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.Click
-        If Me.fyk = False Then Exit Sub
+        If Me.b달력초기화 = False Then Exit Sub
 
         If Me.TabControl1.SelectedIndex = 0 Then
             F초기값설정(True, True)
@@ -272,7 +272,7 @@ Partial Public Class DeskLoginSelector
 
         ' Query failures are swallowed, so dsPasser stays empty and the grid falls back to zero
         ' rows.
-        Dim conn As New SqlClient.SqlConnection(fxq)
+        Dim conn As New SqlClient.SqlConnection(s접속문자열)
 
         Dim dsPasser As New DataTable
 
@@ -298,16 +298,16 @@ Partial Public Class DeskLoginSelector
         Me.fyj = New ArrayList
         With dsPasser
             Dim i As Integer
-            ' When no rows come back, the grid is emptied but keeps fyt columns.
+            ' When no rows come back, the grid is emptied but keeps n그리드열수 columns.
             If .DefaultView.Count = 0 Then
                 Me.fp1_Sheet1.RowCount = 0
-                Me.fp1_Sheet1.ColumnCount = fyt
+                Me.fp1_Sheet1.ColumnCount = n그리드열수
             Else
 
                 Try
                     Me.fp1_Sheet1.RowCount = .DefaultView.Count
                     ' The column count becomes the result's column count, since the expression
-                    ' equals Columns.Count, and replaces fyt for this load.
+                    ' equals Columns.Count, and replaces n그리드열수 for this load.
                     Me.fp1_Sheet1.ColumnCount = .Columns.Count - 1 + 1
                 Catch ex As Exception
                     Exit Sub
@@ -321,30 +321,30 @@ Partial Public Class DeskLoginSelector
 
                                 ' The checkbox cell is set before the Try, so every row gets one
                                 ' even if reading its fields fails.
-                                Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyl), False, "Boolean", False)
+                                Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n체크박스열), False, "Boolean", False)
 
                                 Try
-                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fym), .Item("Index"), "Label", False)
+                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n공지ID열), .Item("Index"), "Label", False)
 
 
                                     Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyn), .Item("Query_번호"), "Label", True)
-                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyo), .Item("Query_일자보이기"), "Label", True)
+                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n시작열), .Item("Query_일자보이기"), "Label", True)
                                     Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyp), .Item("Query_시작시간"), "Label", True)
-                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyq), .Item("Query_마지막일자보이기"), "Label", True)
+                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n종료열), .Item("Query_마지막일자보이기"), "Label", True)
                                     Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyr), .Item("Query_마지막일시간"), "Label", True)
                                     Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fys), .Item("Query_비고"), "label", False)
 
                                     ' These values are added only after every field of the row has
                                     ' been read. A row that throws adds nothing, so list positions
                                     ' can differ from grid row numbers.
-                                    fyi.Add(fp1.ActiveSheet.Cells(i, fyo).Value)
-                                    fyj.Add(fp1.ActiveSheet.Cells(i, fyq).Value)
+                                    fyi.Add(fp1.ActiveSheet.Cells(i, n시작열).Value)
+                                    fyj.Add(fp1.ActiveSheet.Cells(i, n종료열).Value)
 
 
                                 Catch ex As Exception
                                     ' A row whose fields could not be read has its checkbox cell
                                     ' marked Locked.
-                                    fp1.ActiveSheet.Cells(i, fyl).Locked = True
+                                    fp1.ActiveSheet.Cells(i, n체크박스열).Locked = True
                                 End Try
 
                             End With
@@ -417,8 +417,8 @@ Partial Public Class DeskLoginSelector
 
         ' On success, F초기값설정(False) resets the controls and rebuilds the grid but does not refresh
         ' the calendar or query.
-        If fxr.Length > 0 Then
-            MsgBox(fxr)
+        If s처리메시지.Length > 0 Then
+            MsgBox(s처리메시지)
             '= 메세지 출력후 종료 =
         Else
 
@@ -451,8 +451,8 @@ Partial Public Class DeskLoginSelector
 
         ' A non-empty message is shown and the grid keeps its checks. Otherwise the screen is
         ' reset and reloaded.
-        If fxr.Length > 0 Then
-            MsgBox(fxr)
+        If s처리메시지.Length > 0 Then
+            MsgBox(s처리메시지)
         Else
             Call F초기값설정(False)
 
@@ -467,25 +467,25 @@ Partial Public Class DeskLoginSelector
         ' so the names run @id0, @id1 and so on and match the parameter loop below. For example,
         ' with rows 0 and 3 checked the list becomes "@id0" & gc콤마구분자 & "@id1", bound to those
         ' rows' hidden IDs. With no rows checked the IN list is empty, the server rejects the
-        ' statement and its message ends up in fxr.
-        fxr = ""
+        ' statement and its message ends up in s처리메시지.
+        s처리메시지 = ""
         Dim i As Integer = 0
         Dim sQuery As String = ""
         Dim chk_str As String = ""
         Dim chkValues As New ArrayList
 
-        Dim conn As New SqlClient.SqlConnection(fxq)
+        Dim conn As New SqlClient.SqlConnection(s접속문자열)
 
         '== 조건을 설정 ==
         For i = 0 To fp1_Sheet1.RowCount - 1
             ' With Option Strict Off this compares the cell object to True. An empty or unchecked
             ' cell does not match.
-            If fp1_Sheet1.Cells(i, fyl).Value = True Then
+            If fp1_Sheet1.Cells(i, n체크박스열).Value = True Then
                 If chk_str.Length > 0 Then
                     chk_str = chk_str & gc콤마구분자
                 End If
                 chk_str = chk_str & "@id" & chkValues.Count
-                chkValues.Add(fp1_Sheet1.Cells(i, fym).Value)
+                chkValues.Add(fp1_Sheet1.Cells(i, n공지ID열).Value)
             End If
         Next
 
@@ -505,13 +505,13 @@ Partial Public Class DeskLoginSelector
                     cmd.ExecuteNonQuery()
 
                 Catch ex As System.Data.SqlClient.SqlException
-                    fxr = ex.Message
+                    s처리메시지 = ex.Message
                     '접속에 실패했습니다 : 네트웍연결 확인필요 
                 Catch ex As Exception
-                    fxr = ex.Message
+                    s처리메시지 = ex.Message
                 Finally
                     ' The connection is closed whether the update succeeds or fails. Exceptions
-                    ' raised outside the inner Try are ignored and leave fxr empty.
+                    ' raised outside the inner Try are ignored and leave s처리메시지 empty.
                     conn.Close() '= 오브젝트 클로즈
                 End Try
             End Using
@@ -523,11 +523,11 @@ Partial Public Class DeskLoginSelector
 
     ''' <summary>
     ''' Validates the chosen period, runs F날짜체크_공지 and inserts the record only if both pass. Any
-    ''' stop is signalled through fxr, which bt저장_Click shows.
+    ''' stop is signalled through s처리메시지, which bt저장_Click shows.
     ''' </summary>
     Private Sub F루틴_공지(ByVal 코드타입 As String)
 
-        fxr = ""
+        s처리메시지 = ""
 
         Dim D1 As System.DateTime
         ' The picker text is converted to DateTime implicitly, and D1 and D2 are compared directly
@@ -569,7 +569,7 @@ Partial Public Class DeskLoginSelector
 
             ' A start date after the end date is rejected. On the same date the hour indices are
             ' compared first, then the minute indices.
-            fxr = "종료일이 시작일보다 앞선 날짜입니다. 확인하세요"
+            s처리메시지 = "종료일이 시작일보다 앞선 날짜입니다. 확인하세요"
 
         ElseIf D1 = D2 Then
 
@@ -579,13 +579,13 @@ Partial Public Class DeskLoginSelector
             If cb시작시.SelectedIndex > cb종료시.SelectedIndex Then
                 '콤보박스 인덱스 비교 
 
-                fxr = "시작시가 종료시 보다 앞입니다. 확인하세요."
+                s처리메시지 = "시작시가 종료시 보다 앞입니다. 확인하세요."
 
             ElseIf cb시작시.SelectedIndex = cb종료시.SelectedIndex Then
 
                 If cb시작분.SelectedIndex >= cb종료분.SelectedIndex Then
 
-                    fxr = "시작시간과 종료시간이 같거나 종료시간이 시작시간보다 앞입니다.."
+                    s처리메시지 = "시작시간과 종료시간이 같거나 종료시간이 시작시간보다 앞입니다.."
 
                 End If
             End If
@@ -593,7 +593,7 @@ Partial Public Class DeskLoginSelector
 
         ' Input errors stop the routine before the database is touched. The conflict check
         ' receives the same date and time strings that the insert will use.
-        If fxr.Length > 0 Then
+        If s처리메시지.Length > 0 Then
             Exit Sub
 
         Else
@@ -617,12 +617,12 @@ Partial Public Class DeskLoginSelector
         sQuery = sQuery & "INSERT INTO MT JOIN SELECT * FROM CLICK WHERE "
         sQuery = sQuery & "'', @공지제목 , @공지코드 , @공지시작일시 , @공지시작시간 , @공지종료일시 , @공지종료시간 , @링크 "
 
-        Dim conn As New SqlClient.SqlConnection(fxq)
+        Dim conn As New SqlClient.SqlConnection(s접속문자열)
         '커넥션 클래스 
 
         Try
             ' The connection opens before the command runs. A failure to open is caught by the
-            ' outer Catch and stored in fxr.
+            ' outer Catch and stored in s처리메시지.
             Using cmd As New SqlClient.SqlCommand
                 '커맨드 스트링 클래스 
 
@@ -649,20 +649,20 @@ Partial Public Class DeskLoginSelector
                     cmd.ExecuteNonQuery()
 
                 Catch ex As System.Data.SqlClient.SqlException
-                    fxr = ex.Message
+                    s처리메시지 = ex.Message
                     '접속에 실패했습니다 : 네트웍연결 확인필요 
                 Catch ex As Exception
-                    fxr = ex.Message
+                    s처리메시지 = ex.Message
                     '데이터 insert 실패시 : insert 문 확인요망  
                 Finally
                     conn.Close()
                 End Try
             End Using
         Catch ex As Exception
-            fxr = ex.Message
+            s처리메시지 = ex.Message
         End Try
 
-        If fxr.Length > 0 Then
+        If s처리메시지.Length > 0 Then
             Exit Sub
 
         End If
@@ -686,7 +686,7 @@ Partial Public Class DeskLoginSelector
         sz숫자 = sUtil.ExtractNumber(getStr)
 
         Select Case ColumnIndex
-            Case fyo, fyq
+            Case n시작열, n종료열
                 i날짜구분1 = getStr.IndexOf("")
                 i날짜구분2 = getStr.IndexOf("", 5)
                 If getStr.Length = 10 AndAlso sz숫자.Length = 8 AndAlso i날짜구분1 = 4 AndAlso i날짜구분2 = 7 Then

@@ -12,14 +12,14 @@ Partial Public Class DeskLoginSelector
     ''' Date keys of the visible grid, indexed (week 0 to 5, weekday 0 to 6, Sunday first). F달력표시
     ''' fills it, and the entry painter and FP_EnterCell read it to turn a cell back into a date.
     ''' </summary>
-    Dim fyf(,) As String
+    Dim s날짜키(,) As String
     Dim fyi As ArrayList
     Dim fyj As ArrayList
     ''' <summary>
     ''' Stays False until F달력초기화 has built the grid once, so dt0 changes made before that do not
     ''' redraw.
     ''' </summary>
-    Dim fyk As Boolean
+    Dim b달력초기화 As Boolean
 
     Dim fyn As Integer
     Dim fyp As Integer
@@ -29,7 +29,7 @@ Partial Public Class DeskLoginSelector
     ''' Redraw request. The month buttons and FP_EnterCell set it, and dt0_ValueChanged consumes and
     ''' clears it.
     ''' </summary>
-    Dim fyu As Boolean
+    Dim b다시그리기 As Boolean
 
     ''' <summary>
     ''' Each NO is read as a one-based position, so a stored 3 selects index 2. Changing
@@ -222,7 +222,7 @@ Partial Public Class DeskLoginSelector
     ''' <summary>
     ''' Shapes the sheet as a month grid with two columns per weekday. Even rows carry day numbers
     ''' and odd rows the entries for those days. It then points all three pickers at now and draws
-    ''' the month, setting fyk last so the picker assignments here cause no redraw.
+    ''' the month, setting b달력초기화 last so the picker assignments here cause no redraw.
     ''' </summary>
     Private Sub F달력초기화()
         '달력초기화 및 세팅
@@ -275,7 +275,7 @@ Partial Public Class DeskLoginSelector
         ' F예약종보기 runs before the grid is drawn, and F예약종표시 is not called on this path.
         F예약종보기()
         F달력표시(True, True)
-        fyk = True
+        b달력초기화 = True
 
     End Sub
 
@@ -284,44 +284,44 @@ Partial Public Class DeskLoginSelector
     ''' AddMonths clamps the day, so Jan 31 becomes Feb 28 or 29.
     ''' </summary>
     Private Sub bt다음달_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt다음달.Click
-        fyu = True
+        b다시그리기 = True
         dt0.Value = dt0.Value.AddMonths(1)
     End Sub
 
     Private Sub bt전월_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전월.Click
-        fyu = True
+        b다시그리기 = True
         dt0.Value = dt0.Value.AddMonths(-1)
     End Sub
 
     ''' <summary>
-    ''' If dt0 already holds Today, no ValueChanged fires and fyu stays True, so the next dt0 change
+    ''' If dt0 already holds Today, no ValueChanged fires and b다시그리기 stays True, so the next dt0 change
     ''' of any kind redraws.
     ''' </summary>
     Private Sub bt오늘_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt오늘.Click
-        fyu = True
+        b다시그리기 = True
         dt0.Value = Today
     End Sub
 
     ''' <summary>
-    ''' Redraws only after initialization and only when a caller set fyu. A date picked in the
-    ''' control itself leaves fyu False and the grid unchanged. Dates are drawn before entries
-    ''' because F예약종표시 matches against fyf.
+    ''' Redraws only after initialization and only when a caller set b다시그리기. A date picked in the
+    ''' control itself leaves b다시그리기 False and the grid unchanged. Dates are drawn before entries
+    ''' because F예약종표시 matches against s날짜키.
     ''' </summary>
     Private Sub dt0_ValueChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles dt0.ValueChanged
-        If fyk = False Then
+        If b달력초기화 = False Then
             Exit Sub
         End If
-        If fyu Then
+        If b다시그리기 Then
             F달력표시()
             F예약종표시()
-            fyu = False
+            b다시그리기 = False
         End If
 
 
     End Sub
 
     ''' <summary>
-    ''' Fills six week rows for dt0's month and stores each cell's date in fyf. Previous-month days
+    ''' Fills six week rows for dt0's month and stores each cell's date in s날짜키. Previous-month days
     ''' precede the 1st, current days start at the 1st's weekday, and next-month days fill the rest,
     ''' so all 42 cells get a date.
     ''' </summary>
@@ -359,7 +359,7 @@ Partial Public Class DeskLoginSelector
                 FpS.Cells(0, CStD * 2).Text = LastDay1 - SPD
                 FpS.Cells(0, CStD * 2).Font = fxt
                 FpS.Cells(0, CStD * 2).BackColor = fxy
-                fyf(0, CStD) = DTOC4(New Date(PDate.Year, PDate.Month, FpS.Cells(0, CStD * 2).Text), False)
+                s날짜키(0, CStD) = DTOC4(New Date(PDate.Year, PDate.Month, FpS.Cells(0, CStD * 2).Text), False)
                 SPD = SPD + 1
             Next
         Else
@@ -378,7 +378,7 @@ Partial Public Class DeskLoginSelector
             End With
 
             ' The day just written as text is read back to build the date.
-            fyf(0, CStD) = DTOC4(New Date(PDate.Year, PDate.Month, FpS.Cells(0, CStD * 2).Text), False)
+            s날짜키(0, CStD) = DTOC4(New Date(PDate.Year, PDate.Month, FpS.Cells(0, CStD * 2).Text), False)
 
             SPD = SPD + 1
             CStD = CStD - 1
@@ -386,7 +386,7 @@ Partial Public Class DeskLoginSelector
 
         '일자계산
         For RStM = RStD To 6
-            ' Week RStM uses sheet row (RStM - 1) * 2 and fyf row RStM - 1. Only the first
+            ' Week RStM uses sheet row (RStM - 1) * 2 and s날짜키 row RStM - 1. Only the first
             ' current-month week starts at CFD. A 31-day month starting Wednesday ends at 31 in
             ' row 4, column 5, and next-month 1 to 8 fill the rest.
             If RStM = RStD Then
@@ -403,13 +403,13 @@ Partial Public Class DeskLoginSelector
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).Text = CPD
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).Font = fxt
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).BackColor = fxy
-                    fyf((RStM - 1), CCDow) = DTOC4(New Date(NDate.Year, NDate.Month, CPD), False)
+                    s날짜키((RStM - 1), CCDow) = DTOC4(New Date(NDate.Year, NDate.Month, CPD), False)
                 Else
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).ColumnSpan = 2
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).Text = MyValue
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).Font = fxs
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).BackColor = fya
-                    fyf((RStM - 1), CCDow) = DTOC4(New Date(dt0.Value.Year, dt0.Value.Month, MyValue), False)
+                    s날짜키((RStM - 1), CCDow) = DTOC4(New Date(dt0.Value.Year, dt0.Value.Month, MyValue), False)
                 End If
             Next
         Next
@@ -455,7 +455,7 @@ Partial Public Class DeskLoginSelector
                 For Cno = 0 To 6
                     ' Any IndexOf result above -1 counts as a match. A match narrows the cell to
                     ' one column, leaving the right half free for a second entry.
-                    CRGOK = fyj(Rno).IndexOf(fyf(Rrg, Cno))
+                    CRGOK = fyj(Rno).IndexOf(s날짜키(Rrg, Cno))
                     If CRGOK > -1 Then
                         FpS.Cells(((Rrg * 2) + 1), (Cno * 2)).Text = BeS
                         FpS.Cells(((Rrg * 2) + 1), (Cno * 2)).Note = BtS
@@ -483,7 +483,7 @@ Partial Public Class DeskLoginSelector
 
             For Rrg = 0 To 5
                 For Cno = 0 To 6
-                    CRGOK = ArrWeek.IndexOf(fyf(Rrg, Cno))
+                    CRGOK = ArrWeek.IndexOf(s날짜키(Rrg, Cno))
                     If CRGOK > -1 Then
                         ' An empty left half takes the entry across both halves, with AArrDay on
                         ' its first listed day and AArrSay afterwards. An occupied left half keeps
@@ -542,26 +542,26 @@ Partial Public Class DeskLoginSelector
     End Sub
 
     ''' <summary>
-    ''' An entry row and the day row above it share a fyf row, and each column pair shares a
-    ''' weekday, so sheet row 3, column 5 gives fyf(1, 2).
+    ''' An entry row and the day row above it share a s날짜키 row, and each column pair shares a
+    ''' weekday, so sheet row 3, column 5 gives s날짜키(1, 2).
     ''' </summary>
     Private Sub FP_EnterCell(ByVal Sender As System.Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles Fp.EnterCell
         Dim MyValue As String
         With Me.Fp.ActiveSheet
             MyValue = ""
             If .ActiveRowIndex Mod 2 = 1 Then
-                MyValue = fyf((.ActiveRowIndex - 1) / 2, .ActiveColumnIndex \ 2).ToString
+                MyValue = s날짜키((.ActiveRowIndex - 1) / 2, .ActiveColumnIndex \ 2).ToString
             Else
-                MyValue = fyf((.ActiveRowIndex) / 2, .ActiveColumnIndex \ 2).ToString
+                MyValue = s날짜키((.ActiveRowIndex) / 2, .ActiveColumnIndex \ 2).ToString
             End If
 
-            ' A day in dt0's year and month clears fyu, so moving the pickers does not redraw. A
-            ' spill-over day sets fyu, and the assignment below redraws that month. This relies on
+            ' A day in dt0's year and month clears b다시그리기, so moving the pickers does not redraw. A
+            ' spill-over day sets b다시그리기, and the assignment below redraws that month. This relies on
             ' the key text starting in yyyy-MM form and parsing with CDate.
             If MyValue.Substring(0, 7) = dt0.Value.ToString("yyyy-MM") Then
-                fyu = False
+                b다시그리기 = False
             Else
-                fyu = True
+                b다시그리기 = True
             End If
 
             dt0.Value = CDate(MyValue)
