@@ -9,14 +9,14 @@ Partial Public Class ILMAIN
     Public f As fp유틸
     Public f2 As fp유틸
     ''' <summary>
-    ''' wln, wlo and wlp are one-shot requests that Timer2_Tick handles on its next tick and then
+    ''' m편집모드요청, m거래처포커스요청 and m달력표시요청 are one-shot requests that Timer2_Tick handles on its next tick and then
     ''' clears.
     ''' </summary>
-    Private wln As Boolean
-    Private wlo As Boolean
-    Private wlp As Boolean
+    Private m편집모드요청 As Boolean
+    Private m거래처포커스요청 As Boolean
+    Private m달력표시요청 As Boolean
     ''' <summary>
-    ''' Timer2_Tick redraws this calendar for dt날짜's date when wlp has been set.
+    ''' Timer2_Tick redraws this calendar for dt날짜's date when m달력표시요청 has been set.
     ''' </summary>
     Private m달력그리드 As C달력
     ''' <summary>
@@ -160,16 +160,16 @@ Partial Public Class ILMAIN
     ''' in this order: edit mode, then focus, then the calendar.
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick, Timer1.Tick
-        If wln Then
+        If m편집모드요청 Then
             fp.EditMode = True
-            wln = False
+            m편집모드요청 = False
         End If
-        If wlo Then
-            wlo = False
+        If m거래처포커스요청 Then
+            m거래처포커스요청 = False
             tb거래처.Focus()
         End If
-        If wlp Then
-            wlp = False
+        If m달력표시요청 Then
+            m달력표시요청 = False
             m달력그리드.F달력표시(dt날짜.Value, True, False)
         End If
     End Sub

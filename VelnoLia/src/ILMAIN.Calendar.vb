@@ -14,7 +14,7 @@ Partial Public Class ILMAIN
     ''' freight fields, and locks the customer controls. It returns False when the query fails, when
     ''' no row matches, or when that mode finds no customer.
     ''' </summary>
-    Private Function wpa(ByVal DB As OleDbConnection) As Boolean
+    Private Function F전표존재확인(ByVal DB As OleDbConnection) As Boolean
 
         Dim A As Exception
 
@@ -103,7 +103,7 @@ Partial Public Class ILMAIN
 
             Dim DB As OleDbConnection = New OleDbConnection(ConnStr)
             DB.Open()
-            ' Each of the three checks below resets the picker to x가상시계 and sets wlp. Assigning
+            ' Each of the three checks below resets the picker to x가상시계 and sets m달력표시요청. Assigning
             ' Value inside this handler raises ValueChanged again for the reset date.
             If F저장(DB) Then
                 ' For example, with svDAY_OVER of 3 and x가상시계 on the 10th, a date on the 14th is
@@ -111,7 +111,7 @@ Partial Public Class ILMAIN
                 If dt날짜.Value.Date > x가상시계.AddDays(svDAY_OVER) Or dt날짜.Value.Year < svSTARTYEAR Then
                     SIGN("거래일자 지정오류" + ENT2 + "최초로 돌아갑니다.", 2, , True, False, True)
                     dt날짜.Value = x가상시계
-                    wlp = True
+                    m달력표시요청 = True
                 End If
                 ' A date in a later year than x가상시계 is accepted only when that year's table is
                 ' found.
@@ -120,12 +120,12 @@ Partial Public Class ILMAIN
                         F작업로그기록(Me.Text, ENT2 + "재고이동 및 일지마감", False, "", 0, "FUNCTION wpe_ValueChanged ILMAIN.VB")
                         MsgBox("" + ENT & DTOC4(dt날짜.Value, False) + " -----> 는 자료가 없습니다." + ENT2 + "최초로 돌아갑니다.", MsgBoxStyle.Critical, "파일이 생성되지 않은 년도 입니다." + ENT2 + "* 올해: " + drLEFT(DTOC(dt날짜.Value, False, 0), 2))
                         dt날짜.Value = x가상시계
-                        wlp = True
+                        m달력표시요청 = True
                     End If
                 End If
                 If F날짜선택확인(True) = False Then
                     dt날짜.Value = x가상시계
-                    wlp = True
+                    m달력표시요청 = True
                 End If
                 m달력그리드.F달력표시(dt날짜.Value, False, False)
                 mDate = DTOC(dt날짜.Value, False, 0)

@@ -24,16 +24,16 @@ Partial Public Class ILMAIN
     ''' <summary>After a day button: the work date follows the picker and the calendar is redrawn.</summary>
     Private Sub m날짜()
         mDate = DTOC(dt날짜.Value, False, 0)
-        wlp = True
+        m달력표시요청 = True
     End Sub
 
     ''' <summary>Enter on the date (input modes 1-2 and 3-4): input continues at the customer box.</summary>
     Private Sub F입력_상차(ByVal sender As Object, ByVal e As EventArgs)
-        wlo = True
+        m거래처포커스요청 = True
     End Sub
 
     Private Sub F청과_창고(ByVal sender As Object, ByVal e As EventArgs)
-        wlo = True
+        m거래처포커스요청 = True
     End Sub
 
     ''' <summary>Shows (True) or locks (False) the work grid once the date check has passed.</summary>

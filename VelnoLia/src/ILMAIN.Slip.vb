@@ -249,14 +249,14 @@ Partial Public Class ILMAIN
 
   ''' <summary>
   ''' Switches the header to customer entry by showing the text box instead of the label and setting
-  ''' wlo.
+  ''' m거래처포커스요청.
   ''' </summary>
   Private Sub F거래처입력전환()
     bt상호.Enabled = True
     tb거래처.Visible = True
     lb거래처.Visible = False
     tb거래처.Focus()
-    wlo = True
+    m거래처포커스요청 = True
   End Sub
 
   Private Sub bt신규_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt신규.Click
@@ -294,13 +294,13 @@ Partial Public Class ILMAIN
     If F전표보호확인(xCN) = False Then
       Me.Cursor = Cursors.Arrow : Exit Sub
     End If
-    ' A number clamped to Maximum is handled by wou(xCN, True) instead of the normal new-slip
+    ' A number clamped to Maximum is handled by F전표불러오기(xCN, True) instead of the normal new-slip
     ' path.
     If xNO = UpDownNO.Maximum Then
-      wou(xCN, True)
+      F전표불러오기(xCN, True)
       Me.Cursor = Cursors.Arrow : Exit Sub
     End If
-    If cb입력구분.SelectedIndex = 3 AndAlso wpa(xCN) = False Then bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True : Me.Cursor = Cursors.Arrow : Exit Sub
+    If cb입력구분.SelectedIndex = 3 AndAlso F전표존재확인(xCN) = False Then bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : m거래처포커스요청 = True : Me.Cursor = Cursors.Arrow : Exit Sub
     F전표읽기(xCN, "")
     ' Every new slip resets the stored 보금환율 setting to "0.0".
     cfg("보금환율", "0.0")
@@ -319,10 +319,10 @@ Partial Public Class ILMAIN
     Return True
   End Function
 
-  Private Sub wou(ByVal xCN As OleDbConnection, ByVal FW As Boolean)
+  Private Sub F전표불러오기(ByVal xCN As OleDbConnection, ByVal FW As Boolean)
     If F작업권한확인() = False Then Exit Sub
-    ' Because this uses And rather than AndAlso, wpa(xCN) is evaluated even when FW is False.
-    If FW And wpa(xCN) Then
+    ' Because this uses And rather than AndAlso, F전표존재확인(xCN) is evaluated even when FW is False.
+    If FW And F전표존재확인(xCN) Then
       If F전표보호확인(xCN) = False Then Exit Sub
       F전표읽기(xCN, "")
       F전표입력사용(xCN, True)
@@ -331,7 +331,7 @@ Partial Public Class ILMAIN
         '전표번호입력인경우
         F전표입력사용(xCN, True)
       Else
-        bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True
+        bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : m거래처포커스요청 = True
       End If
     End If
   End Sub
@@ -376,13 +376,13 @@ Partial Public Class ILMAIN
       If F작업권한확인() = False Then
         xCN.Close() : Exit Sub
       End If
-      If cb입력구분.SelectedIndex = 3 AndAlso wpa(xCN) = False Then
+      If cb입력구분.SelectedIndex = 3 AndAlso F전표존재확인(xCN) = False Then
         xCN.Close()
         bt상호.Enabled = True
         tb거래처.Visible = True
         lb거래처.Visible = False
         tb거래처.Focus()
-        wlo = True
+        m거래처포커스요청 = True
         Exit Sub
       End If
       If F전표보호확인(xCN) = False Then
@@ -463,20 +463,20 @@ Partial Public Class ILMAIN
         ' of loading.
         mJunNo = 0
         '거래처
-        If mCust = 0 Then xCN.Close() : bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : wlo = True : Me.Cursor = Cursors.Arrow : Exit Sub
+        If mCust = 0 Then xCN.Close() : bt상호.Enabled = True : tb거래처.Visible = True : lb거래처.Visible = False : tb거래처.Focus() : m거래처포커스요청 = True : Me.Cursor = Cursors.Arrow : Exit Sub
       Case 2
         '전표번호
         If mJunNo = 0 Then F신규전표(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
       Case 3
         '거래명세표
-        If wpa(xCN) = False Then F신규전표(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
+        If F전표존재확인(xCN) = False Then F신규전표(xCN) : xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
     End Select
     If F전표보호확인(xCN) = False Then xCN.Close() : Me.Cursor = Cursors.Arrow : Exit Sub
     F전표읽기(xCN, "")
     F전표입력사용(xCN, True)
     xCN.Close()
-    ' wln is set only after a load completes through F전표읽기 and F전표입력사용.
-    wln = True
+    ' m편집모드요청 is set only after a load completes through F전표읽기 and F전표입력사용.
+    m편집모드요청 = True
     Me.Cursor = Cursors.Arrow
   End Sub
 End Class
