@@ -6,7 +6,7 @@ Partial Public Class DeskTeltaDex
     Private esr() As Object
     Private esw As String
 
-    Private Shadows Sub bt매출_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt매출.Click
+    Private Shadows Sub euw(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt매출.Click
         '매출등록
         If Not CodeVault.Entries.Flag(2244) Then
             Dim cmd As OleDbCommand
@@ -144,7 +144,7 @@ Partial Public Class DeskTeltaDex
         End If
     End Sub
 
-    Private Shadows Sub bt품목선택_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품목선택.Click
+    Private Shadows Sub eux(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품목선택.Click
         If CodeVault.Entries.Flag(2248) = False Then Exit Sub
         erz = Now
         Me.Cursor = Cursors.WaitCursor
@@ -170,7 +170,7 @@ Partial Public Class DeskTeltaDex
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Shadows Sub tb품명_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb품명.KeyUp
+    Private Shadows Sub euy(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb품명.KeyUp
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             If tb규격.Enabled = True Then
@@ -178,16 +178,16 @@ Partial Public Class DeskTeltaDex
             Else
                 esp = False
                 bt더미.Focus()
-                bt품목선택_Click(sender, e)
+                eux(sender, e)
             End If
         End If
     End Sub
 
-    Private Shadows Sub tb규격_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb규격.KeyUp
+    Private Shadows Sub euz(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb규격.KeyUp
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             esp = False
-            bt품목선택_Click(sender, e)
+            eux(sender, e)
         End If
     End Sub
 
@@ -200,7 +200,7 @@ Partial Public Class DeskTeltaDex
         End Select
     End Sub
 
-    Private Shadows Sub bt메신저확인처리_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt메신저확인처리.Click
+    Private Shadows Sub evb(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt메신저확인처리.Click
         If CodeVault.Entries.Flag(2252) Then Exit Sub
         erz = Now
         If fpS.RowCount = 0 Then
@@ -218,7 +218,7 @@ Partial Public Class DeskTeltaDex
         MAINUT3.F메신저상태값변경(s, "")
     End Sub
 
-    Private Shadows Sub bt전표연결_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전표연결.Click
+    Private Shadows Sub evc(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt전표연결.Click
         '전표찾기
         If CodeVault.Entries.Flag(2256) Then
             Dim dr As DataRow
@@ -281,29 +281,29 @@ Partial Public Class DeskTeltaDex
     End Sub
 
 
-    Private Shadows Sub bt검색열지우기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색열지우기.Click
+    Private Shadows Sub eve(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt검색열지우기.Click
         tb검색.Text = ""
     End Sub
 
-    Private Shadows Sub bt거래처지우기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처지우기.Click
+    Private Shadows Sub evf(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처지우기.Click
         tb거래처.Text = ""
         lb거래처코드.Text = ""
     End Sub
 
-    Private Shadows Sub bt품명지우기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품명지우기.Click
+    Private Shadows Sub evg(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품명지우기.Click
         tb품명.Text = ""
         lb품목코드.Text = ""
     End Sub
 
-    Private Shadows Sub bt거래처붙여넣기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처붙여넣기.Click
+    Private Shadows Sub evh(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처붙여넣기.Click
         tb거래처.Text = Clipboard.GetText
         bt거래처_Click(sender, e)
     End Sub
 
-    Private Shadows Sub bt품목붙여넣기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품목붙여넣기.Click
+    Private Shadows Sub evi(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품목붙여넣기.Click
         tb품명.Text = Clipboard.GetText
         esp = False
-        bt품목선택_Click(sender, e)
+        eux(sender, e)
     End Sub
 
     Private Shadows Sub evj(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb품명.TextChanged, tb규격.TextChanged
