@@ -496,7 +496,7 @@ Partial Public Class Desk용지주문관리
         write거래처정보(fpAIS.Cells(2, 4).Text, "전체담당자")
 
         '행= 3,4,5,6,7 : 거래처정보로딩(cn2)
-        iby(cn2)
+        F입금내역조회(cn2)
 
         fpAIS.Cells(3, 3).Text = "전체전화"
         ' The right-hand phone is the text after "전화번호:" in the eighth part, digits only.

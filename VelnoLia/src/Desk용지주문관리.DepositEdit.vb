@@ -58,10 +58,10 @@ Partial Public Class Desk용지주문관리
         Return ""
     End Function
     Private Sub bt입금확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt입금확인.Click
-        ' The auto-refresh box is unchecked before the click is handed on to idy with the same
+        ' The auto-refresh box is unchecked before the click is handed on to F입금매칭실행 with the same
         ' sender and arguments.
         ck자동갱신.Checked = False
-        idy(sender, e)
+        F입금매칭실행(sender, e)
     End Sub
     '------------------------------------------------------------------------------------------
     ' 1초에 한번식 ::: 레코드 읽드갸 필요할시

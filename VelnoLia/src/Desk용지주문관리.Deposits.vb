@@ -7,7 +7,7 @@ Partial Public Class Desk용지주문관리
     ''' pattern, colors unpaid rows whose content mentions any account fragment, and selects the
     ''' matched row through F계좌조회행선택.
     ''' </summary>
-    Private Sub iby(ByVal a As OleDb.OleDbConnection)
+    Private Sub F입금내역조회(ByVal a As OleDb.OleDbConnection)
         '출고 계좌정리
         Dim rdo거래처 As Integer = drVAL(read거래처정보("795114"), True)
         Dim str보내는사람 As String = read거래처정보("795126")

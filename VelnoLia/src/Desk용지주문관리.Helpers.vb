@@ -108,7 +108,7 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Matches the selected order's deposit (F입금자동매칭); when it stops, the reason left in m_입금매칭결과 is shown.
     ''' </summary>
-    Private Sub idy(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F입금매칭실행(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim cn As New OleDbConnection(HostConnStr)
         cn.Open()
         If Not F입금자동매칭(cn) AndAlso m_입금매칭결과 <> "" Then MsgBox(m_입금매칭결과)
