@@ -20,7 +20,7 @@ Partial Public Class ILMAIN
     ''' <summary>
     ''' Runs on each change in a grid editor. F줄번호 maps the active grid row to a record index. Even
     ''' grid rows (mChk1 True) are addressed through f and L1, and odd rows through f2 and L2, the
-    ''' same split that wnu uses.
+    ''' same split that F셀이탈처리 uses.
     ''' </summary>
     Private Sub fp_EditChange(ByVal a As System.Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.EditChange
 		If VBECryptedString.StringTable.Check(9860) Then Exit Sub
@@ -237,7 +237,7 @@ Partial Public Class ILMAIN
 	''' worker only when the checked cell is unlocked, and any other column redraws the row with
 	''' F행계산. d is passed through, and both callers here pass False.
 	''' </summary>
-	Private Sub wnu(ByVal a As Integer, ByVal b As Integer, ByVal c As Boolean, _
+	Private Sub F셀이탈처리(ByVal a As Integer, ByVal b As Integer, ByVal c As Boolean, _
 		Optional ByVal d As Boolean = True)
 		If VBECryptedString.StringTable.Check(9868) Then Exit Sub
 		If c Then
@@ -273,7 +273,7 @@ Partial Public Class ILMAIN
 		If mR2 < 0 Then Exit Sub
 		mChk1 = BooIF(drMOD(fpS.ActiveRowIndex, 2) = 0, True, False)
 		F현재줄표시(True)
-		wnu(mR2, b.Column, mChk1, False)
+		F셀이탈처리(mR2, b.Column, mChk1, False)
 		F현재줄표시(False)
 	End Sub
 
@@ -289,7 +289,7 @@ Partial Public Class ILMAIN
 		mC2 = fpS.ActiveColumnIndex  'col
 		mV = fpS.Cells.Item(L1(mR2), f.pos(VBECryptedString.StringTable.Decrypt(1856218), True, True)).Value
 		mChk1 = BooIF(drMOD(fpS.ActiveRowIndex, 2) = 0, True, False)
-		wnu(mR2, mC2, mChk1, False)
+		F셀이탈처리(mR2, mC2, mChk1, False)
 	End Sub
 
 	''' <summary>

@@ -168,9 +168,9 @@ Partial Public Class ILMAIN
       Dim xRows As Integer = F줄번호(fpS.ActiveRowIndex)
       Dim xCols As Integer = fpS.ActiveColumnIndex
       Dim xLR As Boolean = BooIF(drMOD(fpS.ActiveRowIndex, 2) = 0, True, False)
-      ' wnu is given the current row and column so the active cell's state is settled before the
+      ' F셀이탈처리 is given the current row and column so the active cell's state is settled before the
       ' user is asked whether to save.
-      wnu(xRows, xCols, xLR, True)
+      F셀이탈처리(xRows, xCols, xLR, True)
       xRt = MsgBox("저장할것인가?", MsgBoxStyle.YesNoCancel, "") : Me.Cursor = Cursors.WaitCursor
       Select Case xRt
         Case MsgBoxResult.Yes
