@@ -256,7 +256,7 @@ Partial Public Class ILMAIN
     ''' Rebuilds the from side: tjms starts as 예금's value, fjms as 금액's value, and the code text
     ''' comes from 수입금액; AccName then returns the display texts for the record.
     ''' </summary>
-    Private Sub wpw()
+    Private Sub F수입금액처리()
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         Dim DynArr() As String
@@ -353,10 +353,10 @@ Partial Public Class ILMAIN
 
 #Region "MENU-계정 To수정"
     ''' <summary>
-    ''' Rebuilds the to side in the same way as wpw, but edits fjms from the 지출금액 text and writes
+    ''' Rebuilds the to side in the same way as F수입금액처리, but edits fjms from the 지출금액 text and writes
     ''' the results to 지출금액, 지출가격, 예금 and 금액.
     ''' </summary>
-    Private Sub wpx()
+    Private Sub F지출금액처리()
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         Dim DynArr() As String
@@ -406,7 +406,7 @@ Partial Public Class ILMAIN
             fjms = GURSEL(fjms, TACODE_STR)
         End If
 
-        ' As in wpw, a rejection sets fjms to 0 after the message, and the row is still updated.
+        ' As in F수입금액처리, a rejection sets fjms to 0 after the message, and the row is still updated.
         If (vTYP = 5 Or vTYP = 8) And fjms = 10 Then
             fjms = 0
             util.SIGN("계정코드 50은 코드191번의 경비로 수정할수 없습니다", 2, "입력오류", True, False, True)

@@ -22,7 +22,7 @@ Partial Public Class ILMAIN
     ''' cell values, looks up the purchase source from the site or customer, and sends everything
     ''' through make금액부가세. It calls F다음칸이동 only when a is True.
     ''' </summary>
-    Sub wqb(Optional a As Boolean = True)
+    Sub F금액부가세재계산(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx1") Then Exit Sub
 
         ' Every cell below is addressed through L1(r) or L2(r), using this r derived from the
@@ -98,7 +98,7 @@ Partial Public Class ILMAIN
     ''' Runs only when en passes. It prices the record from its 재료 item and then writes the four
     ''' amount cells.
     ''' </summary>
-    Sub wqc(Optional a As Boolean = True)
+    Sub F재료단가적용(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx4") Then
             Dim r As Integer = F줄번호(fpS.ActiveRowIndex)
             Dim reoXja As Integer = fpS.Cells(L1(r), f.pos("fobIG", True, True)).Value
@@ -223,7 +223,7 @@ Partial Public Class ILMAIN
     ''' Recomputes only the 부가세 cell, treating its entered value as a per-unit amount or a rate
     ''' depending on Gubun2.
     ''' </summary>
-    Sub wqe(Optional a As Boolean = True)
+    Sub F부가세재계산(Optional a As Boolean = True)
         If en("8pOAumtjfrxFx6") Then Exit Sub
 
         Dim r As Integer = F줄번호(fpS.ActiveRowIndex)

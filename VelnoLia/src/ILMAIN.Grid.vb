@@ -250,13 +250,13 @@ Partial Public Class ILMAIN
 		Else
 			Select Case b
 				Case f2.pos(VBECryptedString.StringTable.Decrypt(1856150), True, True)
-					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856158), True, True)).Locked Then wqb(d)
+					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856158), True, True)).Locked Then F금액부가세재계산(d)
 				Case f2.pos(VBECryptedString.StringTable.Decrypt(1856166), True, True)
-					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856174), True, True)).Locked Then wqc(d)
+					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856174), True, True)).Locked Then F재료단가적용(d)
 				Case f2.pos(VBECryptedString.StringTable.Decrypt(1856182), True, True)
 					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856190), True, True)).Locked Then wqd(d)
 				Case f2.pos(VBECryptedString.StringTable.Decrypt(1856198), True, True)
-					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856208), True, True)).Locked Then wqe(d)
+					If Not fpS.Cells.Item(L2(a), f2.pos(VBECryptedString.StringTable.Decrypt(1856208), True, True)).Locked Then F부가세재계산(d)
 				Case Else
 					F행계산(a, True)
 			End Select

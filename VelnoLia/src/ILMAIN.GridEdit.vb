@@ -65,7 +65,7 @@ Partial Public Class ILMAIN
                 zc(0) = 5 : zc(1) = 6 : zc(2) = 7 : zc(3) = 8
                 zc(4) = 11 : zc(5) = 12 : zc(6) = 29 : zc(7) = 30
                 If util.ASCAN(zc, nKind) > -1 Then
-                    wma = False : wpw()
+                    wma = False : F수입금액처리()
                     fp.EditMode = True
                 Else
                     If fpS.Cells(ILUTIL.L2(nLine), Me.f2.pos(&H1C6078, True, True)).Locked = True Then  '용량.
@@ -83,7 +83,7 @@ Partial Public Class ILMAIN
                 zc(0) = 5 : zc(1) = 6 : zc(2) = 7 : zc(3) = 8
                 zc(4) = 11 : zc(5) = 12 : zc(6) = 29 : zc(7) = 30
                 If util.ASCAN(zc, nKind) > -1 Then
-                    wma = False : wpx()
+                    wma = False : F지출금액처리()
                     fp.EditMode = True
                 Else
                     wlw = False : F품목선택() '용량
@@ -91,13 +91,13 @@ Partial Public Class ILMAIN
                     fp.EditMode = True
                 End If
             ElseIf nCol = Me.f2.pos(&H1C60E0, True, True) And fpS.Cells(ILUTIL.L2(nLine), Me.f2.pos(&H1C60E8, True, True)).Locked = False Then '실시량
-                wqb(True)
+                F금액부가세재계산(True)
             ElseIf nCol = Me.f2.pos(&H1C6110, True, True) And fpS.Cells(ILUTIL.L2(nLine), Me.f2.pos(&H1C6118, True, True)).Locked = False Then '횟수
-                wqc(True)
+                F재료단가적용(True)
             ElseIf nCol = Me.f2.pos(&H1C6140, True, True) And fpS.Cells(ILUTIL.L2(nLine), Me.f2.pos(&H1C6148, True, True)).Locked = False Then '일수
                 wqd(True)
             ElseIf nCol = Me.f2.pos(&H1C6170, True, True) And fpS.Cells(ILUTIL.L2(nLine), Me.f2.pos(&H1C6178, True, True)).Locked = False Then
-                wqe(True)
+                F부가세재계산(True)
             End If
         End If
         F현재줄표시(False)
