@@ -57,7 +57,7 @@ Partial Public Class GURMAN
         gs += StrIF(ck품목별집계.Checked, "1", "0")
         ' Comparing with the string read at load skips the settings write when nothing changed.
         If uzv <> gs Then cfg(uzt, gs)
-        If uof IsNot Nothing Then uof.Abort()
+        If m인쇄스레드 IsNot Nothing Then m인쇄스레드.Abort()
     End Sub
     Private Sub GURMAN_Load(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True

@@ -9,16 +9,16 @@ Partial Public Class GURMAN
     ''' <summary>
     ''' Created anew for each print and aborted by the stop button.
     ''' </summary>
-    Private uof As System.Threading.Thread
+    Private m인쇄스레드 As System.Threading.Thread
     ''' <summary>
     ''' Progress count that F진행표시 copies into PBar1, reset to 0 by every F실행상태설정 call.
     ''' </summary>
-    Private uog As Integer
+    Private m진행수 As Integer
     Private uoh As Boolean
     ''' <summary>
     ''' Start time in seconds, the base for the elapsed time shown by the tick.
     ''' </summary>
-    Private uoi As Integer
+    Private m시작초 As Integer
     Private uqo As Integer
     Private uqp As Integer
 
@@ -28,7 +28,7 @@ Partial Public Class GURMAN
         If bt종료.Text.Trim = "닫기" Then
             Me.Close()
         Else
-            uof.Abort()
+            m인쇄스레드.Abort()
             F실행상태설정(False)
         End If
     End Sub
@@ -36,7 +36,7 @@ Partial Public Class GURMAN
     Private Sub T1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         F진행표시()
         ' For example, a start at second 100 and a tick at second 165 shows 65 seconds.
-        Dim tSec As Integer = util.ToSECOND(Now) - uoi
+        Dim tSec As Integer = util.ToSECOND(Now) - m시작초
         If tSec > 0 Then
             lbTIME.Text = util.ToTIME(tSec, False)
         End If
@@ -59,8 +59,8 @@ Partial Public Class GURMAN
     Private Sub F진행표시()
         ' This skips a zero maximum, which would divide by zero, and a value above the maximum,
         ' which ProgressBar rejects; 37 of 120 shows 30.8%.
-        If PBar1.Maximum <= 0 Or uog > PBar1.Maximum Then Exit Sub
-        PBar1.Value = uog
+        If PBar1.Maximum <= 0 Or m진행수 > PBar1.Maximum Then Exit Sub
+        PBar1.Value = m진행수
         lbPer.Text = util.ROUND(CDec(PBar1.Value / PBar1.Maximum * 100), 1) & "%"
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class GURMAN
         gb원장하단문구인쇄.Enabled = Not isRunning
         lv복수거래처.Enabled = Not isRunning
         If isRunning = True Then
-            uoi = util.ToSECOND(Now)
+            m시작초 = util.ToSECOND(Now)
             uoh = False
             bt종료.Text = "중단"
         Else
@@ -85,7 +85,7 @@ Partial Public Class GURMAN
             tb거래처.Focus()
         End If
         F라이트제한()
-        uog = 0
+        m진행수 = 0
         F진행표시()
     End Sub
 
@@ -132,8 +132,8 @@ Partial Public Class GURMAN
 
         ' The print window is registered in config.al독립폼 before the worker starts.
         config.al독립폼.Add(New Object() {uzp, ""})
-        uof = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf F인쇄작업))
-        uof.Start()
+        m인쇄스레드 = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf F인쇄작업))
+        m인쇄스레드.Start()
     End Sub
 #End Region
 
