@@ -12,11 +12,11 @@ Partial Public Class Desk용지택배승인
 	''' 출고완료 against 행구분.
 	''' </summary>
 	Function F유효행(ByVal i As Integer) As Boolean
-		If SUBS(FpS.Cells(i, iit.pos("배송완료", True, True)).Text, 1, 5) = "취소건" OrElse Not (FpS.Cells(i, iit.pos("승인", True, True)).Value = False) OrElse FpS.Cells(i, iit.pos("송장번호", True, True)).Text.Trim = "" OrElse FpS.Cells(i, iit.pos("택배코드", True, True)).Text.Trim = "" Then
+		If SUBS(FpS.Cells(i, m_열위치.pos("배송완료", True, True)).Text, 1, 5) = "취소건" OrElse Not (FpS.Cells(i, m_열위치.pos("승인", True, True)).Value = False) OrElse FpS.Cells(i, m_열위치.pos("송장번호", True, True)).Text.Trim = "" OrElse FpS.Cells(i, m_열위치.pos("택배코드", True, True)).Text.Trim = "" Then
 			Exit Function
 		Else
-			If FpS.Cells(i, iit.pos("출고일자", True, True)).Text.Trim <> "" Then
-				If drAT("출고완료", FpS.Cells(i, iit.pos("행구분", True, True)).Text, False) > 0 Then Return True
+			If FpS.Cells(i, m_열위치.pos("출고일자", True, True)).Text.Trim <> "" Then
+				If drAT("출고완료", FpS.Cells(i, m_열위치.pos("행구분", True, True)).Text, False) > 0 Then Return True
 			End If
 		End If
 	End Function
@@ -34,8 +34,8 @@ Partial Public Class Desk용지택배승인
 		' the whole export.
 		For i = 0 To FpS.RowCount - 1
 			If F유효행(i) Then
-				Dim s출고일자 As String = FpS.Cells(i, iit.pos("출고일자", True, True)).Text
-				Dim s송장번호 As String = FpS.Cells(i, iit.pos("송장번호", True, True)).Text
+				Dim s출고일자 As String = FpS.Cells(i, m_열위치.pos("출고일자", True, True)).Text
+				Dim s송장번호 As String = FpS.Cells(i, m_열위치.pos("송장번호", True, True)).Text
 				If DTOC(Today.AddDays(-10), False, 0) > s출고일자 Then
 					If MsgBox(s출고일자 & "일자 " & s송장번호 & "에 대해 택배발송명세를 생성하시겠습니까?", vbYesNo, "재출력 필요") = vbNo Then Exit Sub
 				End If
@@ -54,19 +54,19 @@ Partial Public Class Desk용지택배승인
 			If F유효행(i) Then
 				cnt += 1
 				'1. 데이타 설정 
-				송장출력물(cnt, 0) = FpS.Cells(i, iit.pos("수령자", True, True)).Text
-				송장출력물(cnt, 1) = FpS.Cells(i, iit.pos("우편번호", True, True)).Text
-				송장출력물(cnt, 2) = FpS.Cells(i, iit.pos("주소1", True, True)).Text
-				송장출력물(cnt, 3) = FpS.Cells(i, iit.pos("주소2", True, True)).Text
-				송장출력물(cnt, 4) = FpS.Cells(i, iit.pos("전화1", True, True)).Text
-				송장출력물(cnt, 5) = FpS.Cells(i, iit.pos("휴대폰", True, True)).Text
-				송장출력물(cnt, 6) = FpS.Cells(i, iit.pos("받는분", True, True)).Text
-				송장출력물(cnt, 7) = SUBS(FpS.Cells(i, iit.pos("출고분류", True, True)).Text, 1, 3)
-				송장출력물(cnt, 8) = FpS.Cells(i, iit.pos("송장번호", True, True)).Text
-				송장출력물(cnt, 9) = FpS.Cells(i, iit.pos("출고수량", True, True)).Text
+				송장출력물(cnt, 0) = FpS.Cells(i, m_열위치.pos("수령자", True, True)).Text
+				송장출력물(cnt, 1) = FpS.Cells(i, m_열위치.pos("우편번호", True, True)).Text
+				송장출력물(cnt, 2) = FpS.Cells(i, m_열위치.pos("주소1", True, True)).Text
+				송장출력물(cnt, 3) = FpS.Cells(i, m_열위치.pos("주소2", True, True)).Text
+				송장출력물(cnt, 4) = FpS.Cells(i, m_열위치.pos("전화1", True, True)).Text
+				송장출력물(cnt, 5) = FpS.Cells(i, m_열위치.pos("휴대폰", True, True)).Text
+				송장출력물(cnt, 6) = FpS.Cells(i, m_열위치.pos("받는분", True, True)).Text
+				송장출력물(cnt, 7) = SUBS(FpS.Cells(i, m_열위치.pos("출고분류", True, True)).Text, 1, 3)
+				송장출력물(cnt, 8) = FpS.Cells(i, m_열위치.pos("송장번호", True, True)).Text
+				송장출력물(cnt, 9) = FpS.Cells(i, m_열위치.pos("출고수량", True, True)).Text
 				' list grows in step with the array rows; after the sheet is written, each entry
 				' is read back as the 출고번호 of a master row to update.
-				list.Add(FpS.Cells(i, iit.pos("송장번호별출고번호", True, True)).Text)
+				list.Add(FpS.Cells(i, m_열위치.pos("송장번호별출고번호", True, True)).Text)
 			End If
 		Next
 		If xls Is Nothing Then xls = New Excel.ApplicationClass

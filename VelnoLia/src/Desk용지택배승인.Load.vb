@@ -29,17 +29,17 @@ Partial Public Class Desk용지택배승인
     ''' Layout string that 창크기읽기 reads or defaults. FormClosing compares against it so that an
     ''' unchanged layout is not written back.
     ''' </summary>
-    Dim iik As String
-    Dim iil As String
-    Dim iim As String
-    Dim iin As String
+    Dim m_화면설정값 As String
+    Dim m_화면설정기본값 As String
+    Dim m_화면설정키 As String
+    Dim m_열너비설정 As String
     ''' <summary>
     ''' Grid helper built in Load. Its pos lookups resolve column indexes by field name, so they
     ''' only work after fp정의 has defined the columns from spFIELD.
     ''' </summary>
-    Dim iit As fp유틸
+    Dim m_열위치 As fp유틸
     ''' <summary>
-    ''' Saves the window bounds and every column width as one fixed-width string under the key iim.
+    ''' Saves the window bounds and every column width as one fixed-width string under the key m_화면설정키.
     ''' </summary>
     Private Sub Desk용지택배승인_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If StringDecoder.IsBlocked(3852) = True Then Exit Sub
@@ -59,8 +59,8 @@ Partial Public Class Desk용지택배승인
         Next
         ' Writes only when the layout differs from what was loaded or defaulted, so simply opening
         ' and closing the form leaves the stored value alone.
-        If iik <> jjr2 Then
-            util.cfg(iim, jjr2)
+        If m_화면설정값 <> jjr2 Then
+            util.cfg(m_화면설정키, jjr2)
         End If
     End Sub
     Dim iiq As System.Collections.ArrayList
@@ -97,8 +97,8 @@ Partial Public Class Desk용지택배승인
             Exit Sub
         End If
 
-        iit = New fp유틸(Me.Fp)
-        With iit
+        m_열위치 = New fp유틸(Me.Fp)
+        With m_열위치
             .spFIELD = New String(,) {
                 {StringDecoder.GetString(835510), "", ""},
                 {StringDecoder.GetString(835518), "", ""},
@@ -134,9 +134,9 @@ Partial Public Class Desk용지택배승인
                 {StringDecoder.GetString(835872), "", ""}
             }
         End With
-        iit.spEXTEND = New String(,) {}
+        m_열위치.spEXTEND = New String(,) {}
         ' Builds the sheet columns from spFIELD. Every pos call below depends on this.
-        iit.fp정의(0, 1)
+        m_열위치.fp정의(0, 1)
 
         Me.Fp.ScrollBarTrackPolicy = FarPoint.Win.Spread.ScrollBarTrackPolicy.Both
         Me.FpS.DefaultStyle.CellType = util_Farpoint.TxtCell
@@ -160,32 +160,32 @@ Partial Public Class Desk용지택배승인
         ' Column 0 becomes a two-state checkbox. The locking loop starts at 1, so this column
         ' stays editable.
         Me.FpS.Columns(0).CellType = ch1
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(835898), 1, 1)).Font = New Font(StringDecoder.GetString(835906), 14, FontStyle.Regular, GraphicsUnit.Point, CType(129, Byte))
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(835916), 1, 1)).ForeColor = Color.Red
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(835898), 1, 1)).Font = New Font(StringDecoder.GetString(835906), 14, FontStyle.Regular, GraphicsUnit.Point, CType(129, Byte))
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(835916), 1, 1)).ForeColor = Color.Red
 
         Dim ii As Integer
         For ii = 1 To Me.FpS.ColumnCount - 1
             Me.FpS.Columns(ii).AllowAutoSort = True
             ' Every column except these two is read-only and sortable.
-            If ii <> iit.pos(StringDecoder.GetString(835924), 1, 1) And ii <> iit.pos(StringDecoder.GetString(835932), 1, 1) Then
+            If ii <> m_열위치.pos(StringDecoder.GetString(835924), 1, 1) And ii <> m_열위치.pos(StringDecoder.GetString(835932), 1, 1) Then
                 Me.FpS.Columns(ii).Locked = True
             End If
         Next
         ' Freezing pos + 1 columns keeps everything up to and including that column fixed while
         ' scrolling. For example, if pos returns 3, columns 0 to 3 stay in place.
-        Me.FpS.FrozenColumnCount = iit.pos(StringDecoder.GetString(835940), 1, 1) + 1
+        Me.FpS.FrozenColumnCount = m_열위치.pos(StringDecoder.GetString(835940), 1, 1) + 1
         ch2 = New FarPoint.Win.Spread.CellType.CheckBoxCellType
         With ch2
             .ThreeState = False
             .TextTrue = StringDecoder.GetString(835948)
             .TextFalse = ""
         End With
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(835960), 1, 1)).CellType = ch2
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(835968), 1, 1)).CellType = ihw
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(835976), 1, 1)).CellType = ihx
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(835984), 1, 1)).CellType = ihy
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(835960), 1, 1)).CellType = ch2
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(835968), 1, 1)).CellType = ihw
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(835976), 1, 1)).CellType = ihx
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(835984), 1, 1)).CellType = ihy
 
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(835994), 1, 1)).CellType = util_Farpoint.TxtCell
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(835994), 1, 1)).CellType = util_Farpoint.TxtCell
         ' All three pickers are non-editable and jump by single-character typing. Only the middle
         ' one shows up to 20 items when dropped down; the others show 10.
         ihw.Items = ihz
@@ -205,18 +205,18 @@ Partial Public Class Desk용지택배승인
 
         ' Unlocks two column ranges that the loop above had locked. It must come after the loop,
         ' or the loop would lock them again.
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(836004), 1, 1), iit.pos(StringDecoder.GetString(836012), 1, 1)).Locked = False
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(836024), 1, 1), iit.pos(StringDecoder.GetString(836032), 1, 1)).Locked = False
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(836004), 1, 1), m_열위치.pos(StringDecoder.GetString(836012), 1, 1)).Locked = False
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(836024), 1, 1), m_열위치.pos(StringDecoder.GetString(836032), 1, 1)).Locked = False
 
         ' Three columns are hidden unless the staff code matches one fixed value. The two columns
         ' after this block are hidden for everyone.
         If config.xJIGWON <> StringDecoder.GetString(836040) Then
-            Me.FpS.Columns(iit.pos(StringDecoder.GetString(836046), 1, 1)).Visible = False
-            Me.FpS.Columns(iit.pos(StringDecoder.GetString(836058), 1, 1)).Visible = False
-            Me.FpS.Columns(iit.pos(StringDecoder.GetString(836070), 1, 1)).Visible = False
+            Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(836046), 1, 1)).Visible = False
+            Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(836058), 1, 1)).Visible = False
+            Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(836070), 1, 1)).Visible = False
         End If
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(836088), 1, 1)).Visible = False
-        Me.FpS.Columns(iit.pos(StringDecoder.GetString(836098), 1, 1)).Visible = False
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(836088), 1, 1)).Visible = False
+        Me.FpS.Columns(m_열위치.pos(StringDecoder.GetString(836098), 1, 1)).Visible = False
         ' iii is set before the layout is restored and before search is called.
         iii = True
         Desk용지택배승인_Load기간(sender, e)
@@ -225,24 +225,24 @@ Partial Public Class Desk용지택배승인
     End Sub
 
     ''' <summary>
-    ''' Reads the saved layout (or the default iil), applies the window bounds, then sets each
+    ''' Reads the saved layout (or the default m_화면설정기본값), applies the window bounds, then sets each
     ''' column width from the string.
     ''' </summary>
     Private Sub 창크기읽기()
         If StringDecoder.IsBlocked(3860) = True Then Exit Sub
-        iil = StringDecoder.GetString(836110)
-        iim = StringDecoder.GetString(836342)
-        iik = util.cfgRead(iim, iil)
+        m_화면설정기본값 = StringDecoder.GetString(836110)
+        m_화면설정키 = StringDecoder.GetString(836342)
+        m_화면설정값 = util.cfgRead(m_화면설정키, m_화면설정기본값)
         ' A blank stored value falls back to the default layout string.
-        If iik.Trim = "" Then iik = iil
+        If m_화면설정값.Trim = "" Then m_화면설정값 = m_화면설정기본값
         ' The arguments are passed as top (from 9), left (from 14), width (from 5) and height
         ' (from 1), which is not the order they were saved in.
-        Call MainUt.F폼조정_독립(Me, util.drVAL(util.SUBS(iik, 9, 5)), util.drVAL(util.SUBS(iik, 14, 5)), util.drVAL(util.SUBS(iik, 5, 4)), util.drVAL(util.SUBS(iik, 1, 4)))
-        iin = util.SUBS(iik, 19)
+        Call MainUt.F폼조정_독립(Me, util.drVAL(util.SUBS(m_화면설정값, 9, 5)), util.drVAL(util.SUBS(m_화면설정값, 14, 5)), util.drVAL(util.SUBS(m_화면설정값, 5, 4)), util.drVAL(util.SUBS(m_화면설정값, 1, 4)))
+        m_열너비설정 = util.SUBS(m_화면설정값, 19)
 
         Dim ii, jj As Integer
         For ii = 0 To Me.FpS.Columns.Count - 1
-            jj = util.drVAL(util.SUBS(iin, ii * 3 + 1, 3))
+            jj = util.drVAL(util.SUBS(m_열너비설정, ii * 3 + 1, 3))
             ' Each column reads a 3-character slice starting at ii*3+1. For example, column 2
             ' reads characters 7 to 9. A zero width, such as for a column beyond the saved string,
             ' becomes 50.

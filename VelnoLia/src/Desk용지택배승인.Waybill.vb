@@ -17,10 +17,10 @@ Partial Public Class Desk용지택배승인
         If FpS.RowCount = 0 Then Exit Sub
 
         Dim vBarcode As String
-        ' iit.pos turns the column label into the column index passed to FpS.Cells. Every grid
+        ' m_열위치.pos turns the column label into the column index passed to FpS.Cells. Every grid
         ' lookup on this form goes through it, so a renamed column label changes which cell is
         ' read.
-        vBarcode = FpS.Cells(nRow, iit.pos("송장번호", True, True)).Text
+        vBarcode = FpS.Cells(nRow, m_열위치.pos("송장번호", True, True)).Text
         If vBarcode = "" Then
             Exit Sub
         End If
@@ -47,7 +47,7 @@ Partial Public Class Desk용지택배승인
         ' aborts the whole send and names the row, counted from 1, so nothing is half-saved by
         ' this check.
         For i As Integer = 0 To FpS.RowCount - 1
-            If FpS.Cells(i, 0).Value = True And FpS.Cells(i, iit.pos("송장번호", True, True)).Text.Trim = "" Then
+            If FpS.Cells(i, 0).Value = True And FpS.Cells(i, m_열위치.pos("송장번호", True, True)).Text.Trim = "" Then
                 MsgBox((i + 1) & " 줄에 신규번호에 공백이 있습니다.")
                 Exit Sub
             End If
@@ -58,7 +58,7 @@ Partial Public Class Desk용지택배승인
                 ' UPDATE statement from this single-table SELECT. Fill and Update open and close
                 ' the connection themselves, so it is never opened explicitly.
                 AdoCmd = New System.Data.OleDb.OleDbDataAdapter("Select * From 택배주문 WHERE IDX=?", ACONN) '테이블 명과 주문번호
-                AdoCmd.SelectCommand.Parameters.AddWithValue("@IDX", FpS.Cells(i, iit.pos("IDX", True, True)).Text)
+                AdoCmd.SelectCommand.Parameters.AddWithValue("@IDX", FpS.Cells(i, m_열위치.pos("IDX", True, True)).Text)
                 AdoCmdB = New System.Data.OleDb.OleDbCommandBuilder(AdoCmd)
                 asdt = New System.Data.DataTable
                 AdoCmd.Fill(asdt)
@@ -68,8 +68,8 @@ Partial Public Class Desk용지택배승인
                     dr = asdt.Rows(0)
                     dr("배송그룹") = 5
                     dr("배송타입") = "일반주문"
-                    dr("송장번호") = FpS.Cells(i, iit.pos("송장번호", True, True)).Text
-                    mDay = FpS.Cells(i, iit.pos("주문일시", True, True)).Text
+                    dr("송장번호") = FpS.Cells(i, m_열위치.pos("송장번호", True, True)).Text
+                    mDay = FpS.Cells(i, m_열위치.pos("주문일시", True, True)).Text
                     ' 송장일자 is built from the grid's 주문일시 text through util helpers.
                     dr("송장일자") = util.STRT(util.YEAR4(mDay), "-", "01 00:00:01")
                     ' 송장입력시간 is stamped from config.x서버시계, not from the local clock.
@@ -193,10 +193,10 @@ Partial Public Class Desk용지택배승인
         Dim ARRY As New System.Collections.ArrayList
         If FpS.RowCount = 0 Then Exit Sub
 
-        Dim strSongjangNum As String = FpS.Cells(nRow, iit.pos("송장번호", True, True)).Text
-        Dim strTel As String = FpS.Cells(nRow, iit.pos("핸드폰", True, True)).Text
-        Dim strMsg As String = FpS.Cells(nRow, iit.pos("내용", True, True)).Text
-        Dim strBaljunTaimen As String = FpS.Cells(nRow, iit.pos("발전타임", True, True)).Text
+        Dim strSongjangNum As String = FpS.Cells(nRow, m_열위치.pos("송장번호", True, True)).Text
+        Dim strTel As String = FpS.Cells(nRow, m_열위치.pos("핸드폰", True, True)).Text
+        Dim strMsg As String = FpS.Cells(nRow, m_열위치.pos("내용", True, True)).Text
+        Dim strBaljunTaimen As String = FpS.Cells(nRow, m_열위치.pos("발전타임", True, True)).Text
         If strBaljunTaimen = "" Then
             MsgBox("내용이 없습니다.")
             Exit Sub
