@@ -10,54 +10,54 @@ Partial Public Class GURMULTI
 	Public Function F품목란(ByVal s As Integer, ByVal ri As Integer) As String
 		' Only the item code comes from the FpS sheet row s. Every other value is read from a
 		' parallel array at index ri, so s and ri must point at the same item.
-		Dim 품목코드 As String = FpS.Cells(s, vll.pos("품목코드", True, True)).Text
-		' 한글품명 is an Integer key. It is looked up in vkq below and is also printed directly in the
+		Dim 품목코드 As String = FpS.Cells(s, fp검색창유틸.pos("품목코드", True, True)).Text
+		' 한글품명 is an Integer key. It is looked up in dv품목 below and is also printed directly in the
 		' 결제일 column.
-		Dim 한글품명 As Integer = vle(ri)
-		Dim 결제수량 As Decimal = vkw(ri)
-		Dim 입력수량 As Decimal = vkx(ri)
-		Dim 한글규격 As Decimal = vky(ri)
-		Dim 단가 As Decimal = vkz(ri)
-		Dim 공급가 As Decimal = vla(ri)
-		Dim 영문품명 As String = vks(ri)
-		Dim 영문규격 As String = vkt(ri)
-		Dim 은행사 As Integer = vld(ri)
-		Dim 비고 As String = vku(ri)
+		Dim 한글품명 As Integer = ar품목코드(ri)
+		Dim 결제수량 As Decimal = ar수량(ri)
+		Dim 입력수량 As Decimal = arXCODE(ri)
+		Dim 한글규격 As Decimal = ar단가(ri)
+		Dim 단가 As Decimal = ar금액(ri)
+		Dim 공급가 As Decimal = arECODE(ri)
+		Dim 영문품명 As String = ar사유(ri)
+		Dim 영문규격 As String = ar접수일(ri)
+		Dim 은행사 As Integer = arDELDATE(ri)
+		Dim 비고 As String = arETC1(ri)
 		' When config value A8070 is 1, 영문품명 is blanked, so every column built from it prints
 		' empty. That includes 영문품명, the 적요분리 columns, Summary and 적요1.
 		If util.cfg숫자("A8070", "숫자", "") = 1 Then
 			영문품명 = ""
 		End If
-		' If the key is not in vkq, an empty line is returned before vlz is cleared, so header
+		' If the key is not in dv품목, an empty line is returned before b품목란헤더수집 is cleared, so header
 		' collection waits for a later call that succeeds.
-		Dim 행번호 As Integer = vkq.Find(한글품명)
+		Dim 행번호 As Integer = dv품목.Find(한글품명)
 		If 행번호 = -1 Then
 			Return ""
 		End If
 		Dim sz As String = ""
 		'16999 반복키가 품명영이고 결제일자범위 사용하면 특정결제일만 출력
 		If util.DTOC(dt1.Value, False, 0) <> util.DTOC(dt2.Value, False, 0) AndAlso cb출력조건.SelectedIndex <> 1 AndAlso util.cfg숫자("0335", "", "") = 0 Then
-			sz = util.SUBS(vkr(ri), 4, 10000000) '결제일자
+			sz = util.SUBS(arJUSA(ri), 4, 10000000) '결제일자
 		End If
 		
-		' A true vlz replaces the header list with a fresh ArrayList, which is filled in the same
+		' A true b품목란헤더수집 replaces the header list with a fresh ArrayList, which is filled in the same
 		' loop that builds this row.
-		If vlz = True Then
+		If b품목란헤더수집 = True Then
 			config.x품목란확장_헤더 = New ArrayList
 		End If
 		Dim i As Integer
-		' Each row of vli describes one output column. Index 0 is the key, 1 the width, 3 an
+		' Each row of ar품목란정의 describes one output column. Index 0 is the key, 1 the width, 3 an
 		' optional caption, and 2 chooses prtASPACE when empty or prtRSPACE otherwise for the
 		' header.
-		For i = 0 To vli.GetUpperBound(0)
-			Dim sz0 As Integer = CInt(vli(i, 1))
-			Dim zz1 As String = vli(i, 0).ToString
-			Dim zz2 As String = vli(i, 3).ToString
-			Dim sz3 As String = vli(i, 2).ToString
+		For i = 0 To ar품목란정의.GetUpperBound(0)
+			Dim sz0 As Integer = CInt(ar품목란정의(i, 1))
+			Dim zz1 As String = ar품목란정의(i, 0).ToString
+			Dim zz2 As String = ar품목란정의(i, 3).ToString
+			Dim sz3 As String = ar품목란정의(i, 2).ToString
 			' Each header entry is {padded caption, width, index-2 value, key}. The caption is 목특기
 			' when drAT returns above zero, otherwise the index-3 caption if set, otherwise the
 			' key.
-			If vlz = True Then
+			If b품목란헤더수집 = True Then
 				If sz3 = "" Then
 					If util.drAT("목특기", zz1, False) > 0 Then
 						config.x품목란확장_헤더.Add(New Object() {util.prtASPACE("목특기", sz0, " "), sz0, sz3, zz1})
@@ -74,7 +74,7 @@ Partial Public Class GURMULTI
 					config.x품목란확장_헤더.Add(New Object() {util.prtRSPACE(zz1, sz0), sz0, sz3, zz1})
 				End If
 			End If
-			Dim 행데이터 As DataRowView = vkq.Item(행번호)
+			Dim 행데이터 As DataRowView = dv품목.Item(행번호)
 			' Most columns append one or two spaces and then a value padded to sz0. 공란 columns add
 			' sz0 spaces with no separator. Unmatched keys and unmet conditions add nothing, so
 			' the line length depends on the column list.
@@ -121,19 +121,19 @@ Partial Public Class GURMULTI
 					' and quantity 3 give 4500.
 					sz = sz & "  " & util.prtRSPACE(util.TRA(행데이터.Item("N-CA") * 결제수량, config.xxPICPR, " ", -1, -1), sz0)
 				Case "수량"
-					' vlq is only set while still empty, so whichever of 수량, 수량- or 단가 runs first
+					' s총출고액합산항목 is only set while still empty, so whichever of 수량, 수량- or 단가 runs first
 					' decides between 개 and EA for later rows too.
-					If vlq = "" Then vlq = "개"
+					If s총출고액합산항목 = "" Then s총출고액합산항목 = "개"
 					Dim value As Decimal = 행데이터.Item("N-BC")
 					sz = sz & " " & util.prtASPACE(MainUt.Ea2Box(value, 결제수량, False, 0, 0, False), sz0, " ")
 				Case "수량-"
-					If vlq = "" Then vlq = "EA"
+					If s총출고액합산항목 = "" Then s총출고액합산항목 = "EA"
 					Dim value As Decimal = 행데이터.Item("N-BC")
 					sz = sz & " " & util.prtASPACE(MainUt.Ea2Box(value, 결제수량, True, 0, 0, False), sz0, " ")
 				Case "수량x1000", "수량_수량단위"
 					Dim value As String = util.NullToStr(행데이터.Item("XC-CA")) '단위
 					Dim value2 As String = 영문품명
-					If vli(i, 0) = "수량x1000" Then
+					If ar품목란정의(i, 0) = "수량x1000" Then
 						sz = sz & " " & util.prtASPACE(MainUt.F자유규격(value, value2)(0), sz0, " ")
 					Else
 						sz = sz & " " & util.prtASPACE(MainUt.F자유규격(value, value2)(1), sz0, " ")
@@ -155,7 +155,7 @@ Partial Public Class GURMULTI
 						sz = sz & " " & util.prtRSPACE(util.TRA(결제수량, config.xxPICEA, " ", -1, -1), sz0)
 					End If
 				Case "단가"
-					If vlq = "" Then vlq = "EA"
+					If s총출고액합산항목 = "" Then s총출고액합산항목 = "EA"
 					If util.ASCAN(config.x특수목적_비품목코드, 한글품명) > -1 Then
 						sz = sz & " " & util.prtRSPACE("", sz0)
 					Else
@@ -256,8 +256,8 @@ Partial Public Class GURMULTI
 					sz = sz & ""
 			End Select
 		Next
-		' Cleared only after a full row is built, so headers are collected once per vlz reset.
-		vlz = False
+		' Cleared only after a full row is built, so headers are collected once per b품목란헤더수집 reset.
+		b품목란헤더수집 = False
 		Return sz
 	End Function
 End Class

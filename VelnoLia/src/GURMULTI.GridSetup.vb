@@ -4,30 +4,30 @@ Partial Public Class GURMULTI
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Each of these three fields is assigned an fp유틸 in F그리드정의: vll wraps Fp, vlm wraps FpDB, and vln
+    ''' Each of these three fields is assigned an fp유틸 in F그리드정의: fp검색창유틸 wraps Fp, fpDB유틸 wraps FpDB, and fp전표kp유틸
     ''' wraps a spread created locally. All three stay Nothing until F그리드정의 runs with vkk.일반 True.
     ''' </summary>
-    Private vll As fp유틸
-    Private vlm As fp유틸
-    Private vln As fp유틸
+    Private fp검색창유틸 As fp유틸
+    Private fpDB유틸 As fp유틸
+    Private fp전표kp유틸 As fp유틸
 
     ''' <summary>
     ''' The whole setup runs only when vkk.일반 is True. Otherwise nothing is defined or styled, and
-    ''' later use of vll, vlm or vln meets Nothing.
+    ''' later use of fp검색창유틸, fpDB유틸 or fp전표kp유틸 meets Nothing.
     ''' </summary>
     Private Sub F그리드정의()
         If vkk.일반 = True Then
             Dim valCheck As FarPoint.Win.Spread.CellType.CheckBoxCellType
             ' kp and ks are locals that never go onto the form. The sheet is added before the fp유틸
-            ' is built around kp, so the wrapper receives a spread that already holds a sheet. vln
+            ' is built around kp, so the wrapper receives a spread that already holds a sheet. fp전표kp유틸
             ' keeps the only reference.
             Dim kp As New FarPoint.Win.Spread.FpSpread
             Dim ks As New FarPoint.Win.Spread.SheetView
             kp.Sheets.Add(ks)
 
 
-            vln = New fp유틸(kp)
-            With vln
+            fp전표kp유틸 = New fp유틸(kp)
+            With fp전표kp유틸
                 ' Each row gives a column key, a format string, and a third entry that is blank
                 ' for all ten columns here.
                 .spFIELD = {{"_kp", "", ""}, _
@@ -69,10 +69,10 @@ Partial Public Class GURMULTI
                 ' pass the same (False, True).
                 .fp정의(False, True)
             End With
-            vll = New fp유틸(Fp)
+            fp검색창유틸 = New fp유틸(Fp)
 
-            With vll
-                ' Unlike vln's table, several rows here carry a non-blank third entry, such as 단가
+            With fp검색창유틸
+                ' Unlike fp전표kp유틸's table, several rows here carry a non-blank third entry, such as 단가
                 ' for both unit-price columns.
                 .spFIELD = {{"_No", "", ""}, _
                             {"_name", "#,##0", ""}, _
@@ -107,8 +107,8 @@ Partial Public Class GURMULTI
                 .fp정의(False, True)
             End With
             ' The header text comes from config.SaName rather than the field table. The column is
-            ' found by its key through vll.pos, so its index isn't hard-coded.
-            FpS.ColumnHeader.Cells(0, vll.pos("_약초", True, True)).Text = config.SaName("공단사랑")
+            ' found by its key through fp검색창유틸.pos, so its index isn't hard-coded.
+            FpS.ColumnHeader.Cells(0, fp검색창유틸.pos("_약초", True, True)).Text = config.SaName("공단사랑")
             ' A cfgFCOLOR of 0 selects the black skin and resets the form background to the system
             ' control colour. Any other value selects the yellow skin and leaves BackColor as it
             ' was.
@@ -134,9 +134,9 @@ Partial Public Class GURMULTI
             ' the check box.
             FpS.FrozenColumnCount = 2
             If config.xTEST = False Then
-                ' Outside test mode, every column from the position vll.pos returns for "Check"
+                ' Outside test mode, every column from the position fp검색창유틸.pos returns for "Check"
                 ' through the last column is hidden in one range call.
-                FpS.Columns(vll.pos("Check", True, True), FpS.Columns.Count - 1).Visible = False
+                FpS.Columns(fp검색창유틸.pos("Check", True, True), FpS.Columns.Count - 1).Visible = False
             End If
 
             ' The loop starts at 1, so check-box column 0 stays editable and unsorted, while every
@@ -145,8 +145,8 @@ Partial Public Class GURMULTI
                 FpS.Columns(i).AllowAutoSort = True
                 FpS.Columns(i).Locked = True
             Next i
-            vlm = New fp유틸(FpDB)
-            With vlm
+            fpDB유틸 = New fp유틸(FpDB)
+            With fpDB유틸
                 ' This base table has 36 rows. No fp정의 call is made inside this block, so the
                 ' definition waits until the period rows are appended.
                 .spFIELD = {{"_No", "", ""}, _
@@ -190,14 +190,14 @@ Partial Public Class GURMULTI
             ' Each pass appends six keys that share the suffix util.PSTR(i), one for each prefix.
             ' Over 48 passes that adds 288 rows after the 36 base rows.
             For i As Integer = 1 To 48
-                util.AADD2(vlm.spFIELD, {"_목" & util.PSTR(i), "", ""})
-                util.AADD2(vlm.spFIELD, {"_수" & util.PSTR(i), "", ""})
-                util.AADD2(vlm.spFIELD, {"_금" & util.PSTR(i), "", ""})
-                util.AADD2(vlm.spFIELD, {"_단" & util.PSTR(i), "", ""})
-                util.AADD2(vlm.spFIELD, {"_율" & util.PSTR(i), "", ""})
-                util.AADD2(vlm.spFIELD, {"_비" & util.PSTR(i), "", ""})
+                util.AADD2(fpDB유틸.spFIELD, {"_목" & util.PSTR(i), "", ""})
+                util.AADD2(fpDB유틸.spFIELD, {"_수" & util.PSTR(i), "", ""})
+                util.AADD2(fpDB유틸.spFIELD, {"_금" & util.PSTR(i), "", ""})
+                util.AADD2(fpDB유틸.spFIELD, {"_단" & util.PSTR(i), "", ""})
+                util.AADD2(fpDB유틸.spFIELD, {"_율" & util.PSTR(i), "", ""})
+                util.AADD2(fpDB유틸.spFIELD, {"_비" & util.PSTR(i), "", ""})
             Next i
-            With vlm
+            With fpDB유틸
                 ' spEXTEND is assigned after the loop, and fp정의 follows it, so the definition sees
                 ' both the full field table and these defaults.
                 .spEXTEND = {{"구정약방", "빈도"}, _

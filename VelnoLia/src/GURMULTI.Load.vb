@@ -118,7 +118,7 @@ Partial Public Class GURMULTI
             End If
 
             F그리드정의()
-            fp품목 = vll : fp전표유틸 = vln
+            fp품목 = fp검색창유틸 : fp전표유틸 = fp전표kp유틸
             FpS전표.DefaultStyle.CellType = TxtCell
             FpS전표.ColumnCount = fp전표유틸.fpS.ColumnCount
             ' Both pickers start no earlier than the first day of svSTARTYEAR. The default range

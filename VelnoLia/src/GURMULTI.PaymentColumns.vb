@@ -12,7 +12,7 @@ Partial Public Class GURMULTI
     ''' key matched by the Select Case, and element (X, 1) is the width, converted to Integer when
     ''' it is read.
     ''' </summary>
-    Private vli As Object(,)
+    Private ar품목란정의 As Object(,)
 
     ''' <summary>
     ''' Walks every layout column once and appends its segment, so the result is all segments joined
@@ -21,25 +21,25 @@ Partial Public Class GURMULTI
     Public Function F품목란_입금내역용(ByVal ri As Integer) As String
         Dim prtStr As String = ""
         ' Values are converted from Object on assignment, so a non-numeric element at positions 0
-        ' to 3 throws a cast exception, and an ri outside vlp throws before anything is built.
-        Dim Tsu As Integer = vlp(ri)(0)
-        Dim Kind As Integer = vlp(ri)(1)
+        ' to 3 throws a cast exception, and an ri outside al결제행 throws before anything is built.
+        Dim Tsu As Integer = al결제행(ri)(0)
+        Dim Kind As Integer = al결제행(ri)(1)
         ' Srok and Sidui are the only amounts printed; some columns print them alone and some
         ' print their sum.
-        Dim Srok As Decimal = vlp(ri)(2)
-        Dim Sidui As Decimal = vlp(ri)(3)
-        Dim Msg As String = vlp(ri)(4)
+        Dim Srok As Decimal = al결제행(ri)(2)
+        Dim Sidui As Decimal = al결제행(ri)(3)
+        Dim Msg As String = al결제행(ri)(4)
         Dim leng As Integer
         Dim xxx As String
         Dim mode As Integer
 
         prtStr = ""
         ' GetUpperBound(0) is -1 when the first dimension is empty, so the loop body is skipped.
-        For X As Integer = 0 To vli.GetUpperBound(0)
-            leng = vli(X, 1)
+        For X As Integer = 0 To ar품목란정의.GetUpperBound(0)
+            leng = ar품목란정의(X, 1)
             ' A Nothing key throws here. Keys are compared as exact, case-sensitive text in the
             ' order the cases are listed, and the first match wins.
-            xxx = vli(X, 0).ToString()
+            xxx = ar품목란정의(X, 0).ToString()
             Select Case xxx
                 Case "«∞ˇ"
                     ' Caption columns append fixed text followed by leng spaces, so the segment is

@@ -11,10 +11,10 @@ Partial Public Class GURMULTI
 	''' Each entry is an indexable record read in six positions: quantity, lookup code, unit price,
 	''' unpaid amount, print name and customer text.
 	''' </summary>
-	Dim vlp As System.Collections.ArrayList
-	Dim vlq As String = ""  '총출고액란 합산 항목
-	Dim vlr, vls, vlt, vlu, vlv, vlw, vlx, vly As Decimal
-	Dim vlz As Boolean
+	Dim al결제행 As System.Collections.ArrayList
+	Dim s총출고액합산항목 As String = ""  '총출고액란 합산 항목
+	Dim vlr, vls, d총입금액, d총출고액, d총입금액비고A, d총출고액비고A, d총회수금액, d총회수할인금액 As Decimal
+	Dim b품목란헤더수집 As Boolean
 	
 	'날짜
     Private Sub F행추가(ByRef ParamSeq As Integer, ByRef nD行 As Integer, ByRef ParamDate As Integer, ByRef co As Integer, ByVal ParamConn As OleDbConnection)
@@ -27,8 +27,8 @@ Partial Public Class GURMULTI
 		' can keep filling it.
 		nD行 = FpsDB.RowCount - 1
 		
-		FpsDB.Cells(nD行, vlm.pos("년월일", True, True)).Text = F날짜란(ParamConn, ParamDate, ParamSeq)
-		FpsDB.Cells(nD行, vlm.pos("일련번호", True, True)).Text = ParamSeq
+		FpsDB.Cells(nD行, fpDB유틸.pos("년월일", True, True)).Text = F날짜란(ParamConn, ParamDate, ParamSeq)
+		FpsDB.Cells(nD行, fpDB유틸.pos("일련번호", True, True)).Text = ParamSeq
 		
 	End Sub
 	
@@ -49,68 +49,68 @@ Partial Public Class GURMULTI
 		' If ParamFirstPar is past the last row, the loop body never runs and nothing changes.
 		For nD行 = ParamFirstPar To FpsDB.RowCount - 1
 			If FpsDB.RowCount > 0 Then
-				전판매가총계 = 전판매가총계 + drVAL(FpsDB.Cells(nD行, vlm.pos("g판금액", True, True)).Text, True)
-				판매가누계 = 판매가누계 + drVAL(FpsDB.Cells(nD行, vlm.pos("g판판금액", True, True)).Text, True)
-				부가세누계 = 부가세누계 + drVAL(FpsDB.Cells(nD行, vlm.pos("g부부금액", True, True)).Text, True)
+				전판매가총계 = 전판매가총계 + drVAL(FpsDB.Cells(nD行, fpDB유틸.pos("g판금액", True, True)).Text, True)
+				판매가누계 = 판매가누계 + drVAL(FpsDB.Cells(nD行, fpDB유틸.pos("g판판금액", True, True)).Text, True)
+				부가세누계 = 부가세누계 + drVAL(FpsDB.Cells(nD行, fpDB유틸.pos("g부부금액", True, True)).Text, True)
 				
-				메인 = 메인 + drVAL(FpsDB.Cells(nD行, vlm.pos("g판조출력금액", True, True)).Text, True)
-				누계 = 누계 + drVAL(FpsDB.Cells(nD行, vlm.pos("g파조출력금액", True, True)).Text, True)
+				메인 = 메인 + drVAL(FpsDB.Cells(nD行, fpDB유틸.pos("g판조출력금액", True, True)).Text, True)
+				누계 = 누계 + drVAL(FpsDB.Cells(nD行, fpDB유틸.pos("g파조출력금액", True, True)).Text, True)
 				
 				' Every sum above is read from the row's own cells before this block overwrites
 				' them, so a total includes each row's original value once. In mode 1, rows with
 				' g판판금액 100, 200 and 300 end up showing 100, 300 and 600.
 				Select Case cfgGPAGESOGE
 					Case 1
-						FpsDB.Cells(nD行, vlm.pos("g판조출력금액", True, True)).Text = TRA(전판매가총계, xxPICEA, "%11s", -1, -1)
-						FpsDB.Cells(nD行, vlm.pos("g판판금액", True, True)).Text = TRG(판매가누계, xxPICGUM, "%11s")
-						FpsDB.Cells(nD行, vlm.pos("g부부금액", True, True)).Text = TRG(부가세누계, xxPICGUM, "%11s")
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판조출력금액", True, True)).Text = TRA(전판매가총계, xxPICEA, "%11s", -1, -1)
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판판금액", True, True)).Text = TRG(판매가누계, xxPICGUM, "%11s")
+						FpsDB.Cells(nD行, fpDB유틸.pos("g부부금액", True, True)).Text = TRG(부가세누계, xxPICGUM, "%11s")
 						
-						FpsDB.Cells(nD行, vlm.pos("g파조출력금액", True, True)).Text = TRA(메인, xxPICEA, "%11s", -1, -1)
-						FpsDB.Cells(nD行, vlm.pos("g파판출력금액", True, True)).Text = TRG(누계, xxPICGUM, "%11s")
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파조출력금액", True, True)).Text = TRA(메인, xxPICEA, "%11s", -1, -1)
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파판출력금액", True, True)).Text = TRG(누계, xxPICGUM, "%11s")
 					' In mode 2 the same running totals appear only on the last row; with 100, 200
 					' and 300, rows one and two are blanked and row three shows 600.
 					Case 2
 						If nD行 = FpsDB.RowCount - 1 Then
-							FpsDB.Cells(nD行, vlm.pos("g판조출력금액", True, True)).Text = TRA(전판매가총계, xxPICEA, "%11s", -1, -1)
-							FpsDB.Cells(nD行, vlm.pos("g판판금액", True, True)).Text = TRG(판매가누계, xxPICGUM, "%11s")
-							FpsDB.Cells(nD行, vlm.pos("g부부금액", True, True)).Text = TRG(부가세누계, xxPICGUM, "%11s")
-							FpsDB.Cells(nD行, vlm.pos("g파조출력금액", True, True)).Text = TRA(메인, xxPICEA, "%11s", -1, -1)
-							FpsDB.Cells(nD行, vlm.pos("g파판출력금액", True, True)).Text = TRG(누계, xxPICGUM, "%11s")
+							FpsDB.Cells(nD行, fpDB유틸.pos("g판조출력금액", True, True)).Text = TRA(전판매가총계, xxPICEA, "%11s", -1, -1)
+							FpsDB.Cells(nD行, fpDB유틸.pos("g판판금액", True, True)).Text = TRG(판매가누계, xxPICGUM, "%11s")
+							FpsDB.Cells(nD行, fpDB유틸.pos("g부부금액", True, True)).Text = TRG(부가세누계, xxPICGUM, "%11s")
+							FpsDB.Cells(nD行, fpDB유틸.pos("g파조출력금액", True, True)).Text = TRA(메인, xxPICEA, "%11s", -1, -1)
+							FpsDB.Cells(nD行, fpDB유틸.pos("g파판출력금액", True, True)).Text = TRG(누계, xxPICGUM, "%11s")
 						Else
-							FpsDB.Cells(nD行, vlm.pos("g판조출력금액", True, True)).Text = ""
-							FpsDB.Cells(nD行, vlm.pos("g판판금액", True, True)).Text = ""
-							FpsDB.Cells(nD行, vlm.pos("g부부금액", True, True)).Text = ""
+							FpsDB.Cells(nD行, fpDB유틸.pos("g판조출력금액", True, True)).Text = ""
+							FpsDB.Cells(nD行, fpDB유틸.pos("g판판금액", True, True)).Text = ""
+							FpsDB.Cells(nD行, fpDB유틸.pos("g부부금액", True, True)).Text = ""
 							
-							FpsDB.Cells(nD行, vlm.pos("g판급출력금액", True, True)).Text = ""
-							FpsDB.Cells(nD行, vlm.pos("g판부출력금액", True, True)).Text = ""
-							FpsDB.Cells(nD行, vlm.pos("g파조출력금액", True, True)).Text = ""
+							FpsDB.Cells(nD行, fpDB유틸.pos("g판급출력금액", True, True)).Text = ""
+							FpsDB.Cells(nD行, fpDB유틸.pos("g판부출력금액", True, True)).Text = ""
+							FpsDB.Cells(nD行, fpDB유틸.pos("g파조출력금액", True, True)).Text = ""
 							
-							FpsDB.Cells(nD行, vlm.pos("g파판출력금액", True, True)).Text = ""
+							FpsDB.Cells(nD行, fpDB유틸.pos("g파판출력금액", True, True)).Text = ""
 						End If
 					' Modes 3, 4, 7 and 8 only blank columns, each mode a different set. Any other
 					' value leaves every cell as read.
 					Case 3
-						FpsDB.Cells(nD行, vlm.pos("g판조출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g판판금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g부부금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g판급출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g판부출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g판판출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g파조출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g파판출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판조출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판판금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g부부금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판급출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판부출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판판출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파조출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파판출력금액", True, True)).Text = ""
 					Case 4
-						FpsDB.Cells(nD行, vlm.pos("g판조출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g판판금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g부부금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g파조출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g파판출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판조출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판판금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g부부금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파조출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파판출력금액", True, True)).Text = ""
 					Case 7
-						FpsDB.Cells(nD行, vlm.pos("g판급출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판급출력금액", True, True)).Text = ""
 					Case 8
-						FpsDB.Cells(nD行, vlm.pos("g판조출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g판판금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g파조출력금액", True, True)).Text = ""
-						FpsDB.Cells(nD行, vlm.pos("g파판출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판조출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g판판금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파조출력금액", True, True)).Text = ""
+						FpsDB.Cells(nD行, fpDB유틸.pos("g파판출력금액", True, True)).Text = ""
 				End Select
 			End If
 			
@@ -140,42 +140,42 @@ Partial Public Class GURMULTI
 		nPage = nPage + 1
 		FpsDB.RowCount += 1
 		nD行 = FpsDB.RowCount - 1
-		FpsDB.Cells(nD行, vlm.pos("년월일", True, True)).Text = F날짜란(ParamConn, nRow검색창, nPage)
-		FpsDB.Cells(nD行, vlm.pos("일련번호", True, True)).Text = CStr(nPage)
+		FpsDB.Cells(nD行, fpDB유틸.pos("년월일", True, True)).Text = F날짜란(ParamConn, nRow검색창, nPage)
+		FpsDB.Cells(nD行, fpDB유틸.pos("일련번호", True, True)).Text = CStr(nPage)
 		
 		'거래처
 		If nF > 0 Then
-			FpsDB.Cells(nD行, vlm.pos("거래처", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("주소", True, True)).Text = GuraeReadFast(ParamConn, "주소", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("전화", True, True)).Text = GuraeReadFast(ParamConn, "전화", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("FAX", True, True)).Text = GuraeReadFast(ParamConn, "FAX", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("호칭", True, True)).Text = GuraeReadFast(ParamConn, "호칭", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("담당자명", True, True)).Text = GuraeReadFast(ParamConn, "담당자명", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("사업자번호", True, True)).Text = GuraeReadFast(ParamConn, "사업자번호", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("업태", True, True)).Text = GuraeReadFast(ParamConn, "업태", nF, False, False)
-			FpsDB.Cells(nD行, vlm.pos("시저", True, True)).Text = CStr(nF)
+			FpsDB.Cells(nD行, fpDB유틸.pos("거래처", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("주소", True, True)).Text = GuraeReadFast(ParamConn, "주소", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("전화", True, True)).Text = GuraeReadFast(ParamConn, "전화", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("FAX", True, True)).Text = GuraeReadFast(ParamConn, "FAX", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("호칭", True, True)).Text = GuraeReadFast(ParamConn, "호칭", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("담당자명", True, True)).Text = GuraeReadFast(ParamConn, "담당자명", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("사업자번호", True, True)).Text = GuraeReadFast(ParamConn, "사업자번호", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("업태", True, True)).Text = GuraeReadFast(ParamConn, "업태", nF, False, False)
+			FpsDB.Cells(nD行, fpDB유틸.pos("시저", True, True)).Text = CStr(nF)
 		End If
 		
 		' Set true as soon as any first-column value gives drAT("12", ...) a positive result. The
 		' scan stops at that first hit, and the flag then governs whether print names are appended
 		' for every entry below.
 		vbl적립금 = False
-		For i = 0 To vli.GetUpperBound(0)
-			If drAT("12", vli(i, 0).ToString(), False) > 0 Then
+		For i = 0 To ar품목란정의.GetUpperBound(0)
+			If drAT("12", ar품목란정의(i, 0).ToString(), False) > 0 Then
 				vbl적립금 = True
 				Exit For
 			End If
 		Next 
 		
-		For	i = 0 To vlp.Count - 1
+		For	i = 0 To al결제행.Count - 1
 			' Option Strict Off lets these late-bound reads convert implicitly; a value that
 			' cannot convert to the target type throws at run time.
-			vn수량 = vlp.Item(i)(0)
-			nDnext = vlp.Item(i)(1)
-			vn단가 = vlp.Item(i)(2)
-			vl미지급 = vlp.Item(i)(3)
-			vs출력품명 = vlp.Item(i)(4)
-			str거래처 = vlp.Item(i)(5)
+			vn수량 = al결제행.Item(i)(0)
+			nDnext = al결제행.Item(i)(1)
+			vn단가 = al결제행.Item(i)(2)
+			vl미지급 = al결제행.Item(i)(3)
+			vs출력품명 = al결제행.Item(i)(4)
+			str거래처 = al결제행.Item(i)(5)
 			
 			' Only a positive code triggers the GuraeRead lookup; zero or negative gives an empty
 			' name.
@@ -187,9 +187,9 @@ Partial Public Class GURMULTI
 			
 			' The column name is numbered from one, so entry 0 fills "품  목1" and entry 1 fills "품
 			' 목2".
-			FpsDB.Cells(nD行, vlm.pos("품  목" & i + 1, True, True)).Text = SUBS(str거래처, 4, 5) & "    " & KSTR2(vn수량, 0) & "   " & vn거래처 & " " & StrIF(vbl적립금, vs출력품명, "")
+			FpsDB.Cells(nD行, fpDB유틸.pos("품  목" & i + 1, True, True)).Text = SUBS(str거래처, 4, 5) & "    " & KSTR2(vn수량, 0) & "   " & vn거래처 & " " & StrIF(vbl적립금, vs출력품명, "")
 			
-			If cfgGITEM_EXT = 1 Then FpsDB.Cells(nD行, vlm.pos("품  목" & i + 1, True, True)).Text &= _
+			If cfgGITEM_EXT = 1 Then FpsDB.Cells(nD行, fpDB유틸.pos("품  목" & i + 1, True, True)).Text &= _
 				vbTab & _
 				TRA(vn단가 + vl미지급, xxPICGUM, "%11s", -1, -1).Trim()
 			
@@ -198,22 +198,22 @@ Partial Public Class GURMULTI
 			' 1200 into "90" and clears "92".
 			Select Case cfg숫자("초기화", "미지급금액", "")
 				Case 1
-					FpsDB.Cells(nD行, vlm.pos("98" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vn단가 + vl미지급, xxPICGUM, "%11s")
-					FpsDB.Cells(nD行, vlm.pos("99" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vl미지급, xxPICVAT, "%11s") & " "
+					FpsDB.Cells(nD行, fpDB유틸.pos("98" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vn단가 + vl미지급, xxPICGUM, "%11s")
+					FpsDB.Cells(nD行, fpDB유틸.pos("99" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vl미지급, xxPICVAT, "%11s") & " "
 				Case 2
-					FpsDB.Cells(nD行, vlm.pos("90" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vn단가, xxPICGUM, "%11s")
-					FpsDB.Cells(nD行, vlm.pos("91" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vl미지급, xxPICVAT, "%11s") & " "
+					FpsDB.Cells(nD行, fpDB유틸.pos("90" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vn단가, xxPICGUM, "%11s")
+					FpsDB.Cells(nD行, fpDB유틸.pos("91" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vl미지급, xxPICVAT, "%11s") & " "
 				Case Else
-					FpsDB.Cells(nD行, vlm.pos("90" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vn단가 + vl미지급, xxPICGUM, "%11s")
-					FpsDB.Cells(nD行, vlm.pos("92" & PSTR(CDec(i + 1)), True, True)).Text = ""
+					FpsDB.Cells(nD行, fpDB유틸.pos("90" & PSTR(CDec(i + 1)), True, True)).Text = TRG(vn단가 + vl미지급, xxPICGUM, "%11s")
+					FpsDB.Cells(nD行, fpDB유틸.pos("92" & PSTR(CDec(i + 1)), True, True)).Text = ""
 			End Select
 			
 			' A single entry with a blank name and blank print name adds nothing to the combined
 			' column. With two or more entries, each one always appends a tab-separated segment.
-			If vn거래처.Trim() <> "" Or vs출력품명.Trim() <> "" Or vlp.Count > 1 Then
+			If vn거래처.Trim() <> "" Or vs출력품명.Trim() <> "" Or al결제행.Count > 1 Then
 				If drAT("9", vn거래처, False) > 0 Then vs출력품명 = STRT(vs출력품명, "9", "")
 				
-				With FpsDB.Cells(nD行, vlm.pos("품  목", True, True))
+				With FpsDB.Cells(nD行, fpDB유틸.pos("품  목", True, True))
 					.Text = .Text & vbTab & KSTR2(vn수량, 0) & vbTab & _
 						(vn거래처 & " " & vs출력품명).Trim() & vbTab & _
 						TRA(vn단가 + vl미지급, xxPICGUM, "%11s", -1, -1).Trim() & vbTab
@@ -222,9 +222,9 @@ Partial Public Class GURMULTI
 		Next 
 		
 		' The same amount from the search grid is written to both the "100" and "101" columns.
-		vn금액 = drVAL(FpS.Cells(nRow검색창, vll.pos("5", True, True)).Text, True)
-		FpsDB.Cells(nD行, vlm.pos("100", True, True)).Text = TRG(vn금액, xxPICGUM, "%11s")
-		FpsDB.Cells(nD行, vlm.pos("101", True, True)).Text = TRG(vn금액, xxPICGUM, "%11s")
+		vn금액 = drVAL(FpS.Cells(nRow검색창, fp검색창유틸.pos("5", True, True)).Text, True)
+		FpsDB.Cells(nD行, fpDB유틸.pos("100", True, True)).Text = TRG(vn금액, xxPICGUM, "%11s")
+		FpsDB.Cells(nD行, fpDB유틸.pos("101", True, True)).Text = TRG(vn금액, xxPICGUM, "%11s")
 	End Function
 	
 End Class

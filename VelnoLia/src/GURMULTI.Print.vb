@@ -6,10 +6,10 @@ Imports FarPoint.Excel
 Partial Public Class GURMULTI
     Inherits System.Windows.Forms.Form
 
-    Dim vjy As String
-    Dim vlj(,) As Object
+    Dim s담당 As String
+    Dim ar날짜란정의(,) As Object
 
-    Dim vlk As Boolean
+    Dim b개별환경적용 As Boolean
 
     ''' <summary>
     ''' Runs only when the call with 9420 returns True. It then checks for printers, collects the
@@ -42,12 +42,12 @@ Partial Public Class GURMULTI
         Dim i1 As Integer = 0
         Dim 사업장ID As Integer
 
-        ' Column 0 is the tick box. For every ticked row, the value from the column that vll.pos
+        ' Column 0 is the tick box. For every ticked row, the value from the column that fp검색창유틸.pos
         ' resolves is added to ar, so ar.Count equals the number of ticked rows.
         For i = 0 To FpS.RowCount - 1
             If FpS.Cells(i, 0).Value = True Then
 
-                dd = CInt(util.drVAL(FpS.Cells(i, vll.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1764996), True, True)).Text, True))
+                dd = CInt(util.drVAL(FpS.Cells(i, fp검색창유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1764996), True, True)).Text, True))
                 ar.Add(dd)
 
             End If
@@ -72,7 +72,7 @@ Partial Public Class GURMULTI
         FpsDB.RowCount = 0
 
         ' A non-first form choice with cfgCONWIN_GPR at 0 opens the Tio거래표 dialog. Cancelling it
-        ' ends the whole print. vlk records whether this path was taken and is handed to the
+        ' ends the whole print. b개별환경적용 records whether this path was taken and is handed to the
         ' printer as is개별환경적용.
         If cb양식.SelectedIndex <> 0 AndAlso config.cfgCONWIN_GPR = 0 Then
             Dim 조건 As New Tio거래표
@@ -82,9 +82,9 @@ Partial Public Class GURMULTI
             If 조건.ShowDialog <> DialogResult.OK Then Exit Sub
 
             cb품목합산인쇄.SelectedIndex = CInt(util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765062), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765080), ""))
-            vlk = True
+            b개별환경적용 = True
         Else
-            vlk = False
+            b개별환경적용 = False
         End If
 
         '-------------------------------------------------------------------------------------------------------
@@ -120,9 +120,9 @@ Partial Public Class GURMULTI
         ' stops the print.
         If FreeFormUtil.CHK_FORM(행수, chss.GetUpperBound(0), FORM1, "") = False Then Exit Sub 'MAX품목수, UpperBound, form
 
-        ' vli is rebuilt from empty on every print, so rows from an earlier run are not carried
+        ' ar품목란정의 is rebuilt from empty on every print, so rows from an earlier run are not carried
         ' over.
-        vli = New String(,) {}
+        ar품목란정의 = New String(,) {}
 
         For i = 1 To 행수
             ' After the two-character count, each row uses a four-character slot. The offsets
@@ -144,7 +144,7 @@ Partial Public Class GURMULTI
 
             ' fv is the per-line text from arrCFG for this chss line, or "" when nothing is set.
             If arrCFG(linecnt - 1) <> "" Then fv = arrCFG(linecnt - 1) Else fv = ""
-            util.arrObjADD(vli, chss(linecnt, 1), tmp, chss(linecnt, 4), fv)
+            util.arrObjADD(ar품목란정의, chss(linecnt, 1), tmp, chss(linecnt, 4), fv)
         Next
         '----------------------------------------------------------------------------------------------
         '-> 날짜길이 선택
@@ -154,14 +154,14 @@ Partial Public Class GURMULTI
         If config.MAINWORK = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765238) Or util.drVAL(util.SUBS(FORM1, 1, 2), True) = 0 Then FORM1 = chss(0, 0)
         행수 = Val(util.SUBS(FORM1, 1, 2)) : If FreeFormUtil.CHK_FORM(행수, chss.GetUpperBound(0), FORM1, "") = False Then Exit Sub 'MAX품목수
 
-        ' The date columns are built the same way as the item columns, but into vlj and without
+        ' The date columns are built the same way as the item columns, but into ar날짜란정의 and without
         ' per-line text.
-        vlj = New String(,) {}
+        ar날짜란정의 = New String(,) {}
 
         For i = 1 To 행수
             linecnt = Val(util.SUBS(FORM1, i * 4 - 1, 2))
             tmp = Val(util.SUBS(FORM1, i * 4 + 1, 2))
-            util.arrObjADD(vlj, chss(linecnt, 1), tmp)
+            util.arrObjADD(ar날짜란정의, chss(linecnt, 1), tmp)
         Next i
 
         Me.Cursor = Cursors.WaitCursor
@@ -188,11 +188,11 @@ Partial Public Class GURMULTI
 
                 ' The cell text is taken from its third character onward. The value from the last
                 ' ticked row becomes the voucher date when no issue date is chosen.
-                jun = util.SUBS(FpS.Cells(i, vll.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765426), True, True)).Text, 3, 10000000)
-                dd = CInt(util.drVAL(FpS.Cells(i, vll.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765436), True, True)).Text, True))
-                거래처ID = CInt(util.drVAL(FpS.Cells(i, vll.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765448), True, True)).Text, True))
-                사업장ID = CInt(util.drVAL(FpS.Cells(i, vll.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765464), True, True)).Text, True))
-                bankNum = CInt(util.drVAL(FpS.Cells(i, vll.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765472), True, True)).Text, True))
+                jun = util.SUBS(FpS.Cells(i, fp검색창유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765426), True, True)).Text, 3, 10000000)
+                dd = CInt(util.drVAL(FpS.Cells(i, fp검색창유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765436), True, True)).Text, True))
+                거래처ID = CInt(util.drVAL(FpS.Cells(i, fp검색창유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765448), True, True)).Text, True))
+                사업장ID = CInt(util.drVAL(FpS.Cells(i, fp검색창유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765464), True, True)).Text, True))
+                bankNum = CInt(util.drVAL(FpS.Cells(i, fp검색창유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765472), True, True)).Text, True))
 
                 ' With the second output condition selected, an issue record is written for every
                 ' ticked row on the open connection, before FpRead runs for that row.
@@ -239,7 +239,7 @@ Partial Public Class GURMULTI
             vs3.InWork = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765598)
 
             vs3.mCust = 거래처ID
-            vs3.mCustName = vjy
+            vs3.mCustName = s담당
             vs3.mSa = 사업장ID
 
             ' The totals start at zero. All properties are set before F초기화, which runs before the
@@ -250,7 +250,7 @@ Partial Public Class GURMULTI
 
             vs3.p기타1 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765606)
             vs3.p기타2 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765612)
-            vs3.f전표 = vln
+            vs3.f전표 = fp전표kp유틸
             vs3.Fps전표 = FpS전표
 
             vs3.MinimizeBox = False
@@ -277,9 +277,9 @@ Partial Public Class GURMULTI
 
             '---------------------------------------------------------------------------------
             is팩스환경충족 = is팩스환경충족 And (util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765704), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765722), "")) = 2
-            거래처명 = FpsDB.Cells(0, vlm.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765728), True, True)).Text
-            기본팩스사업장ID = CInt(util.drVAL(FpsDB.Cells(0, vlm.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765738), True, True)).Text, True))
-            기본팩스 = FpsDB.Cells(0, vlm.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765746), True, True)).Text
+            거래처명 = FpsDB.Cells(0, fpDB유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765728), True, True)).Text
+            기본팩스사업장ID = CInt(util.drVAL(FpsDB.Cells(0, fpDB유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765738), True, True)).Text, True))
+            기본팩스 = FpsDB.Cells(0, fpDB유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765746), True, True)).Text
 
             '-> 해당 거래처 팩스번호
             If is팩스환경충족 = True Then
@@ -287,7 +287,7 @@ Partial Public Class GURMULTI
                     ' Every later row must share the first row's workplace ID. A mismatch cancels
                     ' the whole print, not just the fax.
                     For i = 1 To FpsDB.RowCount - 1
-                        If 기본팩스사업장ID <> util.drVAL(FpsDB.Cells(i, vlm.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765756), True, True)).Text, True) Then
+                        If 기본팩스사업장ID <> util.drVAL(FpsDB.Cells(i, fpDB유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765756), True, True)).Text, True) Then
                             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765764), MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1765830))
                             is팩스 = False
                             Me.Cursor = Cursors.Arrow
@@ -315,12 +315,12 @@ Partial Public Class GURMULTI
             Me.Cursor = Cursors.WaitCursor
 
             Dim vs4 As New C거래명세표
-            ' The statement printer gets the filled FpsDB grid, the vlm column lookup, the fax
+            ' The statement printer gets the filled FpsDB grid, the fpDB유틸 column lookup, the fax
             ' decisions and the customer ID. GoGo is called only after all of these are set.
             vs4.FpsDB = FpsDB
-            vs4.is개별환경적용 = vlk
+            vs4.is개별환경적용 = b개별환경적용
             vs4.p팩스 = 기본팩스
-            vs4.fDB = vlm
+            vs4.fDB = fpDB유틸
             vs4.is팩스출력 = is팩스
             vs4.is팩스환경충족 = is팩스환경충족
             vs4.p문서명 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1766072)
@@ -328,8 +328,8 @@ Partial Public Class GURMULTI
             ' 라인48 is True only when the page line count is exactly 48.
             vs4.라인48 = util.BooIF(MainUt.GPR_PageLine() = 48, True, False)
 
-            ' The vma flag is passed through unchanged.
-            vs4.is수주만인쇄 = vma
+            ' The b수주만인쇄 flag is passed through unchanged.
+            vs4.is수주만인쇄 = b수주만인쇄
 
             vs4.GoGo()
 

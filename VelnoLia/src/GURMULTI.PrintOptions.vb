@@ -143,17 +143,17 @@ Partial Public Class GURMULTI
                     ' only those spaces in front of the remarks.
                     Tmp문자 = SPACE(10)
 
-                    T일반수량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("일반수량", True, True)).Text, True)
-                    T대체2수량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("대체2수량", True, True)).Text, True)
+                    T일반수량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("일반수량", True, True)).Text, True)
+                    T대체2수량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("대체2수량", True, True)).Text, True)
 
-                    T대체1수량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("대체1수량", True, True)).Text, True)
-                    T대체1중량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("대체1중량", True, True)).Text, True)
+                    T대체1수량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("대체1수량", True, True)).Text, True)
+                    T대체1중량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("대체1중량", True, True)).Text, True)
 
-                    T일반중량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("일반중량", True, True)).Text, True)
-                    T대체2중량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("대체2중량", True, True)).Text, True)
+                    T일반중량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("일반중량", True, True)).Text, True)
+                    T대체2중량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("대체2중량", True, True)).Text, True)
 
-                    T대체후수량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("대체후수량", True, True)).Text, True)
-                    T대체후중량 = drVAL(Me.FpsDB.Cells(nRowDB, vlm.pos("대체후중량", True, True)).Text, True)
+                    T대체후수량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("대체후수량", True, True)).Text, True)
+                    T대체후중량 = drVAL(Me.FpsDB.Cells(nRowDB, fpDB유틸.pos("대체후중량", True, True)).Text, True)
 
                     ' Kinds 1, 3, 19 and 22 take the quantity columns; kinds 2, 4 and 23 take the
                     ' weight columns.

@@ -14,51 +14,51 @@ Partial Public Class GURMULTI
     Private vjv As String
     Private vjw As Integer
     ''' <summary>
-    ''' vkr through vlf are parallel arrays with one slot per distinct barcode key. The same index
+    ''' arJUSA through arUTGROUP are parallel arrays with one slot per distinct barcode key. The same index
     ''' refers to the same item in every array. FpRead empties and refills them on each call, then
     ''' rewrites them in sorted order before FP_WRITE reads them.
     ''' </summary>
-    Private vkr() As String
-    Private vks() As String
-    Private vkt() As String
-    Private vku() As String
-    Private vkv() As String
-    Private vkw() As Decimal
-    Private vkx() As Decimal
-    Private vky() As Decimal
-    Private vkz() As Decimal
-    Private vla() As Decimal
+    Private arJUSA() As String
+    Private ar사유() As String
+    Private ar접수일() As String
+    Private arETC1() As String
+    Private arETC2() As String
+    Private ar수량() As Decimal
+    Private arXCODE() As Decimal
+    Private ar단가() As Decimal
+    Private ar금액() As Decimal
+    Private arECODE() As Decimal
     Private vlb() As Integer
-    Private vlc() As Integer
-    Private vld() As Integer
-    Private vle() As Integer
-    Private vlf() As Integer
+    Private ar구분() As Integer
+    Private arDELDATE() As Integer
+    Private ar품목코드() As Integer
+    Private arUTGROUP() As Integer
     ''' <summary>
-    ''' FpRead resets both totals to zero. vlh then sums the quantities of printed items whose code
+    ''' FpRead resets both totals to zero. d수량합계 then sums the quantities of printed items whose code
     ''' is not in config.x특수목적_비품목코드.
     ''' </summary>
     Private vlg As Decimal
-    Private vlh As Decimal
+    Private d수량합계 As Decimal
 
     Private Sub FpRead(cnDB As OleDbConnection, i As Integer)
 
-        vjv = util.SUBS(FpS.Cells(i, vll.pos("진료과코드", True, True)).Text, 3, 10000000)
+        vjv = util.SUBS(FpS.Cells(i, fp검색창유틸.pos("진료과코드", True, True)).Text, 3, 10000000)
 
-        vjw = util.drVAL(FpS.Cells(i, vll.pos("직종", True, True)).Text, True)
-        vjx = util.drVAL(FpS.Cells(i, vll.pos("사번", True, True)).Text, True)
+        vjw = util.drVAL(FpS.Cells(i, fp검색창유틸.pos("직종", True, True)).Text, True)
+        vjx = util.drVAL(FpS.Cells(i, fp검색창유틸.pos("사번", True, True)).Text, True)
 
-        vjz = util.drVAL(FpS.Cells(i, vll.pos("부서", True, True)).Text, True)
-        Dim nTmp As Integer = util.drVAL(FpS.Cells(i, vll.pos("구분", True, True)).Text, True)
+        vjz = util.drVAL(FpS.Cells(i, fp검색창유틸.pos("부서", True, True)).Text, True)
+        Dim nTmp As Integer = util.drVAL(FpS.Cells(i, fp검색창유틸.pos("구분", True, True)).Text, True)
 
         Select Case cb출력조건.SelectedIndex + 1
             Case 1 '사번순 출력
-                vkp.RowFilter = "GB_SABUN=" & vjx
+                dv판매.RowFilter = "GB_SABUN=" & vjx
             Case 2
                 ' Condition 2 narrows the items by the row's 사번 plus vjv and vjw. Condition 3
                 ' narrows them by 사번 and the 부서 value vjz.
-                vkp.RowFilter = "GB_SABUN=" & vjx & " and GB_JIKJONG=" & vjw & " and GB_DEPT='" & vjv & "'"
+                dv판매.RowFilter = "GB_SABUN=" & vjx & " and GB_JIKJONG=" & vjw & " and GB_DEPT='" & vjv & "'"
             Case 3
-                vkp.RowFilter = "GB_SABUN=" & vjx & " and GB_DEPT=" & vjz
+                dv판매.RowFilter = "GB_SABUN=" & vjx & " and GB_DEPT=" & vjz
         End Select
 
         Dim SS As Integer
@@ -91,24 +91,24 @@ Partial Public Class GURMULTI
         ' Resetting every array to zero length makes the append helpers start from index 0.
         ' Without it, a previous row's items would still be there when FP_WRITE runs.
         ReDim ssHEAD(-1)
-        ReDim vkr(-1)
-        ReDim vks(-1)
-        ReDim vkt(-1)
-        ReDim vku(-1)
-        ReDim vkv(-1)
+        ReDim arJUSA(-1)
+        ReDim ar사유(-1)
+        ReDim ar접수일(-1)
+        ReDim arETC1(-1)
+        ReDim arETC2(-1)
         ReDim vlb(-1)
-        ReDim vlc(-1)
-        ReDim vle(-1)
-        ReDim vld(-1)
-        ReDim vkw(-1)
-        ReDim vkx(-1)
-        ReDim vky(-1)
-        ReDim vkz(-1)
-        ReDim vla(-1)
-        ReDim vlf(-1)
+        ReDim ar구분(-1)
+        ReDim ar품목코드(-1)
+        ReDim arDELDATE(-1)
+        ReDim ar수량(-1)
+        ReDim arXCODE(-1)
+        ReDim ar단가(-1)
+        ReDim ar금액(-1)
+        ReDim arECODE(-1)
+        ReDim arUTGROUP(-1)
 
         vlg = 0
-        vlh = 0
+        d수량합계 = 0
 
         Dim SumQty As Decimal
         Dim SumTot As Decimal
@@ -124,8 +124,8 @@ Partial Public Class GURMULTI
         syRv = New ArrayList
         '조제실,간호부이기능 체크
         If config.cfgPR_PART = 1 Then
-            For SS = 0 To vkp.Count - 1
-                sA1 = CInt(util.NullToNum(vkp(SS).Item("GB_SABUN")))
+            For SS = 0 To dv판매.Count - 1
+                sA1 = CInt(util.NullToNum(dv판매(SS).Item("GB_SABUN")))
 
                 If sA1 > 0 Then
                     nJunso = ItemUT.ItemReadFast(cnDB, "SELECT count(*) FROM INSACM where junso = '9' and sabun=", sA1, True, False)
@@ -136,31 +136,31 @@ Partial Public Class GURMULTI
                 End If
             Next
         End If
-        vlp = New ArrayList
+        al결제행 = New ArrayList
 
-        For SS = 0 To vkp.Count - 1
-            sJuSa = vkp(SS).Item("GB_JUSA")
-            sGuBun = vkp(SS).Item("GB_GUBUN")
-            sGuSab = vkp(SS).Item("GB_SABUN")
-            sA4 = vkp(SS).Item("GB_DOCCODE")
-            sA6 = vkp(SS).Item("GB_DELDATE")
-            sA1 = CInt(util.NullToNum(vkp(SS).Item("GB_GBN")))
-            sPart = CInt(util.NullToNum(vkp(SS).Item("GB_PART")))
-            sA7 = vkp(SS).Item("GB_CNT")
-            sA5 = vkp(SS).Item("GB_XCODE")
-            sA3 = vkp(SS).Item("GB_UPRICE")
-            sA2 = vkp(SS).Item("GB_GOKIN")
-            sE_CODE = vkp(SS).Item("GB_ECODE")
-            sUtGROUP = CInt(util.NullToNum(vkp(SS).Item("GB_UTGROUP")))
-            sMidon = vkp(SS).Item("GB_MIDON")
-            sBRSAYU = vkp(SS).Item("GB_BRSAYU")
-            sJEPSU_DATE = vkp(SS).Item("GB_JEPSU_DATE")
-            sETC1 = util.NullToStr(vkp(SS).Item("GB_ETC1"))
-            sETC2 = util.NullToStr(vkp(SS).Item("GB_ETC2"))
+        For SS = 0 To dv판매.Count - 1
+            sJuSa = dv판매(SS).Item("GB_JUSA")
+            sGuBun = dv판매(SS).Item("GB_GUBUN")
+            sGuSab = dv판매(SS).Item("GB_SABUN")
+            sA4 = dv판매(SS).Item("GB_DOCCODE")
+            sA6 = dv판매(SS).Item("GB_DELDATE")
+            sA1 = CInt(util.NullToNum(dv판매(SS).Item("GB_GBN")))
+            sPart = CInt(util.NullToNum(dv판매(SS).Item("GB_PART")))
+            sA7 = dv판매(SS).Item("GB_CNT")
+            sA5 = dv판매(SS).Item("GB_XCODE")
+            sA3 = dv판매(SS).Item("GB_UPRICE")
+            sA2 = dv판매(SS).Item("GB_GOKIN")
+            sE_CODE = dv판매(SS).Item("GB_ECODE")
+            sUtGROUP = CInt(util.NullToNum(dv판매(SS).Item("GB_UTGROUP")))
+            sMidon = dv판매(SS).Item("GB_MIDON")
+            sBRSAYU = dv판매(SS).Item("GB_BRSAYU")
+            sJEPSU_DATE = dv판매(SS).Item("GB_JEPSU_DATE")
+            sETC1 = util.NullToStr(dv판매(SS).Item("GB_ETC1"))
+            sETC2 = util.NullToStr(dv판매(SS).Item("GB_ETC2"))
 
             stQ = sBRSAYU
             If util.ASCAN(New Integer() {5, 6, 11, 12, 28, 31}, sGuBun) > -1 AndAlso sA2 + sE_CODE <> 0 Then
-                vlp.Add(New Object() {sGuBun, sA4, sA2, sE_CODE, sBRSAYU, sJuSa})
+                al결제행.Add(New Object() {sGuBun, sA4, sA2, sE_CODE, sBRSAYU, sJuSa})
             End If
 
             Dim bFound As Boolean = True '조제실,간호부이기능 체크
@@ -188,7 +188,7 @@ Partial Public Class GURMULTI
 
             If bFound Then
                 '1007start ==============================
-                If vkn And sE_CODE = 0 Then
+                If b부가세분리 And sE_CODE = 0 Then
                     SumQty = sA7
                     SumTot = util.ROUND(sA2 / 1.1, 0) '창간첫날 디폴트 할인적용 1/11
 
@@ -205,7 +205,7 @@ Partial Public Class GURMULTI
 
                 If sA1 > 0 Then '8/13쌍포
                     If System.Array.IndexOf(config.x특수목적_비품목코드, sA1) = -1 Then
-                        vlh = vlh + SumQty
+                        d수량합계 = d수량합계 + SumQty
                     End If
                     sBarocd = ""
                     ' The configured mode chooses the merge key. 0 gives an empty key, 1 uses
@@ -236,28 +236,28 @@ Partial Public Class GURMULTI
                     ' come from the first item that created it.
                     If LDOT = -1 Or sBarocd.Length = 0 Then
                         util.arrStrADD(ssHEAD, sBarocd)
-                        util.arrStrADD(vkr, sJuSa)
-                        util.AADD(vlc, sGuBun)
-                        util.AADD(vle, sA1)
-                        util.arrDecADD(vkw, SumQty)
-                        util.arrDecADD(vkx, sA5)
-                        util.arrDecADD(vky, SumDan)
-                        util.arrDecADD(vkz, SumTot)
-                        util.arrDecADD(vla, SumECode)
-                        util.AADD(vlf, sUtGROUP)
-                        util.AADD(vld, sA6)
+                        util.arrStrADD(arJUSA, sJuSa)
+                        util.AADD(ar구분, sGuBun)
+                        util.AADD(ar품목코드, sA1)
+                        util.arrDecADD(ar수량, SumQty)
+                        util.arrDecADD(arXCODE, sA5)
+                        util.arrDecADD(ar단가, SumDan)
+                        util.arrDecADD(ar금액, SumTot)
+                        util.arrDecADD(arECODE, SumECode)
+                        util.AADD(arUTGROUP, sUtGROUP)
+                        util.AADD(arDELDATE, sA6)
                         util.AADD(vlb, sMidon)
-                        util.arrStrADD(vks, sBRSAYU)
-                        util.arrStrADD(vkt, sJEPSU_DATE)
-                        util.arrStrADD(vku, sETC1)
-                        util.arrStrADD(vkv, sETC2)
+                        util.arrStrADD(ar사유, sBRSAYU)
+                        util.arrStrADD(ar접수일, sJEPSU_DATE)
+                        util.arrStrADD(arETC1, sETC1)
+                        util.arrStrADD(arETC2, sETC2)
                     Else
                         ' A merge only adds quantity, GB_XCODE, total and discount. The slot's
-                        ' unit price in vky stays that of its first item.
-                        vkw(LDOT) = vkw(LDOT) + SumQty
-                        vkx(LDOT) = vkx(LDOT) + sA5
-                        vkz(LDOT) = vkz(LDOT) + SumTot
-                        vla(LDOT) = vla(LDOT) + SumECode
+                        ' unit price in ar단가 stays that of its first item.
+                        ar수량(LDOT) = ar수량(LDOT) + SumQty
+                        arXCODE(LDOT) = arXCODE(LDOT) + sA5
+                        ar금액(LDOT) = ar금액(LDOT) + SumTot
+                        arECODE(LDOT) = arECODE(LDOT) + SumECode
                     End If
                 End If
 
@@ -270,13 +270,13 @@ Partial Public Class GURMULTI
         ' sort by the index alone.
         LDOT1 = CInt(util.cfg숫자("소분류별 분류문구", "소분류별 분류문구", ""))
 
-        For SS = 0 To vkr.GetUpperBound(0)
+        For SS = 0 To arJUSA.GetUpperBound(0)
             ' Takes a snapshot of each slot in its original order. The arrays below are
             ' overwritten in place, and without this copy entries would be read after being
-            ' replaced. vkv is not in the snapshot.
-            syDat.Add(New Object() {vkr(SS), vlc(SS), vle(SS), vkw(SS), vkx(SS), vky(SS), vkz(SS), vla(SS), vld(SS), vlb(SS), vks(SS), vkt(SS), vku(SS), vlf(SS)})
+            ' replaced. arETC2 is not in the snapshot.
+            syDat.Add(New Object() {arJUSA(SS), ar구분(SS), ar품목코드(SS), ar수량(SS), arXCODE(SS), ar단가(SS), ar금액(SS), arECODE(SS), arDELDATE(SS), vlb(SS), ar사유(SS), ar접수일(SS), arETC1(SS), arUTGROUP(SS)})
 
-            sA1 = vle(SS)
+            sA1 = ar품목코드(SS)
 
             ' Each sort key is name text followed by the slot index as a five-character suffix.
             ' Codes that are not positive, or are in x특수목적품목코드, get only the suffix, so their
@@ -335,23 +335,23 @@ Partial Public Class GURMULTI
             ' which is used to copy that slot from syDat into position SS.
             i1 = util.drVAL(util.drRIGHT(syRv(SS), 5), True)
 
-            vkr(SS) = syDat(i1)(0)
-            vlc(SS) = syDat(i1)(1)
-            vle(SS) = syDat(i1)(2)
-            vkw(SS) = syDat(i1)(3)
-            vkx(SS) = syDat(i1)(4)
-            vky(SS) = syDat(i1)(5)
-            vkz(SS) = syDat(i1)(6)
-            vla(SS) = syDat(i1)(7)
-            vld(SS) = syDat(i1)(8)
+            arJUSA(SS) = syDat(i1)(0)
+            ar구분(SS) = syDat(i1)(1)
+            ar품목코드(SS) = syDat(i1)(2)
+            ar수량(SS) = syDat(i1)(3)
+            arXCODE(SS) = syDat(i1)(4)
+            ar단가(SS) = syDat(i1)(5)
+            ar금액(SS) = syDat(i1)(6)
+            arECODE(SS) = syDat(i1)(7)
+            arDELDATE(SS) = syDat(i1)(8)
             vlb(SS) = syDat(i1)(9)
-            vks(SS) = syDat(i1)(10)
-            vkt(SS) = syDat(i1)(11)
-            vku(SS) = syDat(i1)(12)
-            vlf(SS) = syDat(i1)(13)
-            ' vkv gets the trimmed first 20 characters of the sort key, which is the category text
+            ar사유(SS) = syDat(i1)(10)
+            ar접수일(SS) = syDat(i1)(11)
+            arETC1(SS) = syDat(i1)(12)
+            arUTGROUP(SS) = syDat(i1)(13)
+            ' arETC2 gets the trimmed first 20 characters of the sort key, which is the category text
             ' for that slot, in place of the GB_ETC2 value stored earlier.
-            vkv(SS) = util.drLEFT(syRv(SS), 20).Trim
+            arETC2(SS) = util.drLEFT(syRv(SS), 20).Trim
 
         Next
 
