@@ -39,11 +39,11 @@ Partial Public Class ITEMWON
         Dim arr() As String
 
         arr = ITEMEDIT(0, k품명, kk, False, Me.yyq, False, False, 0, "")
-        yzg = CInt(arr(0))
+        n선택품목코드 = CInt(arr(0))
         ' Set whether or not an item came back.
         Me.yyq = True 'Type=2
         ' With zero or less the list, the text boxes and bt인쇄 keep their previous state.
-        If yzg > 0 Then
+        If n선택품목코드 > 0 Then
 
             Me.tb품명.Text = arr(1)
             k품명 = arr(1)
@@ -56,8 +56,8 @@ Partial Public Class ITEMWON
             Me.lv복수품목.Items.Clear()
             Me.lv복수품목.Items.Add(k품명)
             Me.lv복수품목.Items(0).SubItems.Add(kk)
-            Me.lv복수품목.Items(0).SubItems.Add(ItemRead("수량단위", yzg, False, False))
-            Me.lv복수품목.Items(0).SubItems.Add(yzg)
+            Me.lv복수품목.Items(0).SubItems.Add(ItemRead("수량단위", n선택품목코드, False, False))
+            Me.lv복수품목.Items(0).SubItems.Add(n선택품목코드)
             Me.lv복수품목.Items(0).Checked = True
 
             Me.bt인쇄.Focus()
@@ -101,8 +101,8 @@ Partial Public Class ITEMWON
         If Not Me.yyt Then
         Else
             ' The 1-based position is passed to cfg, so the first entry sends 1, and the result is
-            ' kept in yyv.
-            Me.yyv = cfg(CS_PRT3, cb출력양식.SelectedIndex + 1) '출력양식
+            ' kept in n출력양식.
+            Me.n출력양식 = cfg(CS_PRT3, cb출력양식.SelectedIndex + 1) '출력양식
         End If
 
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class ITEMWON
     End Sub
 
     Private Sub ck오늘_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
-        If Not Me.yyj Then Exit Sub
+        If Not Me.is로드완료 Then Exit Sub
 
         'The month that is displayed by DateTimePicker.
         Me.dt1.Format = DateTimePickerFormat.Custom
@@ -270,17 +270,17 @@ Partial Public Class ITEMWON
 #End Region
 
     Private Sub ck옵션_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck계정색상표시.CheckedChanged, ck현장인쇄.CheckedChanged, ck거래내역없어도인쇄.CheckedChanged, ck단가.CheckedChanged, ck금액표시.CheckedChanged
-        If Not Me.yyj Then Exit Sub
+        If Not Me.is로드완료 Then Exit Sub
 
         Dim k As Integer
 
-        ' Every control in yyi is recolored, not only the sender: blue when checked, black
+        ' Every control in a옵션체크목록 is recolored, not only the sender: blue when checked, black
         ' otherwise.
-        For k = 0 To UBound(Me.yyi)
-            If Me.yyi(k).Checked Then
-                Me.yyi(k).ForeColor = Color.Blue
+        For k = 0 To UBound(Me.a옵션체크목록)
+            If Me.a옵션체크목록(k).Checked Then
+                Me.a옵션체크목록(k).ForeColor = Color.Blue
             Else
-                Me.yyi(k).ForeColor = Color.Black
+                Me.a옵션체크목록(k).ForeColor = Color.Black
             End If
         Next
     End Sub

@@ -184,8 +184,8 @@ Partial Public Class ITEMWON
 
         ' Each ledger type hides its own set of columns by name through frm.pos on the base sheet
         ' fpS.
-        ' yyv, the layout number (1 to 5), picks the title and the hidden columns.
-        Select Case yyv
+        ' n출력양식, the layout number (1 to 5), picks the title and the hidden columns.
+        Select Case n출력양식
             Case 1 : frm.Text = "품목별거래기본원장"
                 frm.fpS.Columns.Item(frm.pos("거래처코드", True)).Visible = False     '거래처코드
                 frm.fpS.Columns.Item(frm.pos("메모1", True)).Visible = False
@@ -229,12 +229,12 @@ Partial Public Class ITEMWON
         If cfgRead("품목별거래원장TITLE", "", "") <> "" Then frm.Text = TRIM(cfgRead("품목별거래원장TITLE", "", ""))
         frm.Title = frm.Text
 
-        PBar1.Maximum = progressbar : yyl = 0
+        PBar1.Maximum = progressbar : n진행값 = 0
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
 
         ' The header text is changed on fpS before the loop clones fpS for the later items.
-        If yyv = 2 Or yyv = 4 Then
+        If n출력양식 = 2 Or n출력양식 = 4 Then
             '메인 fp값 변경
             frm.fpS.ColumnHeader.Cells(0, frm.pos("분류지출", True)).Text = "출고처"
         End If
@@ -288,6 +288,6 @@ Partial Public Class ITEMWON
         Next
         ' The flag is set only when the method reaches its end. Every early exit leaves it
         ' unchanged.
-        yym = True
+        is출력완료 = True
     End Sub
 End Class

@@ -431,8 +431,8 @@ Partial Public Class ITEMWON
                     If config.cfgFWORK <> 31 Then
                         sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106604), True)).Text = util.TRA(balQty3, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106614), -1, -1)
                     End If
-                ElseIf curBJ = 24 And yyv = 5 Then
-                    ' Kind 24 is handled only when yyv is 5. It touches balQty3 and
+                ElseIf curBJ = 24 And n출력양식 = 5 Then
+                    ' Kind 24 is handled only when n출력양식 is 5. It touches balQty3 and
                     ' kindTotal(9), never balAmt or sumAmt. Its sign flips with config.cfgFWORK:
                     ' subtracted when it is 31, added otherwise.
                     kindTotal(9) = kindTotal(9) + curDS
@@ -448,9 +448,9 @@ Partial Public Class ITEMWON
                     If config.cfgFWORK <> 31 Then
                         sheet.Cells(nROW, colMap.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106694), True)).Text = util.TRA(balQty3, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2106704), -1, -1)
                     End If
-                ElseIf curBJ = 25 And yyv = 5 Then
-                    ' Kind 25 is also handled only when yyv is 5. It always subtracts from
-                    ' balQty3 and counts in kindTotal(10). With any other yyv, kinds 24 and
+                ElseIf curBJ = 25 And n출력양식 = 5 Then
+                    ' Kind 25 is also handled only when n출력양식 is 5. It always subtracts from
+                    ' balQty3 and counts in kindTotal(10). With any other n출력양식, kinds 24 and
                     ' 25 match no branch.
                     kindTotal(10) = kindTotal(10) + curDS
                     d7단가 = curPANA - curPANB
@@ -632,9 +632,9 @@ Partial Public Class ITEMWON
             End If
             '  ----------------------------------------------------------------------------'
             합계비고 = ""
-            ' yyv picks one fixed trailing note: cases 2, 3 and 4 each use a different
+            ' n출력양식 picks one fixed trailing note: cases 2, 3 and 4 each use a different
             ' looked-up text, while 1, 5 and any other value leave it empty.
-            Select Case yyv
+            Select Case n출력양식
                 Case 1
                 Case 2
                     합계비고 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2107832)
@@ -645,7 +645,7 @@ Partial Public Class ITEMWON
                 Case 5
             End Select
             ' The note row, spanning all columns, is added only when a note was chosen, so
-            ' yyv 1 or 5 ends the grid at the rows above.
+            ' n출력양식 1 or 5 ends the grid at the rows above.
             If 합계비고 <> "" Then
                 sheet.RowCount = sheet.RowCount + 1
                 nROW = sheet.RowCount - 1

@@ -2,46 +2,46 @@ Option Explicit On
 Partial Public Class ITEMWON
     Inherits System.Windows.Forms.Form
 
-    Dim yyi() As Object, yyj As Boolean
+    Dim a옵션체크목록() As Object, is로드완료 As Boolean
     ''' <summary>
     ''' Background print thread started by the print button. Both the cancel path and form closing
     ''' call Abort on it.
     ''' </summary>
-    Dim yyk As System.Threading.Thread
+    Dim th품목원장 As System.Threading.Thread
     ''' <summary>
     ''' Progress count that F진행표시 copies into PBar1 on each timer tick; F작업모드 resets it to 0.
     ''' </summary>
-    Dim yyl As Integer
+    Dim n진행값 As Integer
     ''' <summary>
     ''' Checked on every timer tick. When True, the run is finished up and frm is shown; F작업모드 clears
     ''' it first, so the form is shown once.
     ''' </summary>
-    Dim yym As Boolean
+    Dim is출력완료 As Boolean
     ''' <summary>
     ''' Start time in seconds from ToSECOND, recorded by F작업모드(True); the tick subtracts it to get
     ''' elapsed time.
     ''' </summary>
-    Dim yyn As Integer
+    Dim n시작초 As Integer
     ''' <summary>
     ''' Insert-statement prefix rebuilt on every print click from cfgFJUNINP14, the branch and the
     ''' layout.
     ''' </summary>
     Dim yyp As String
     Dim yyt As Boolean
-    Dim yyv As Integer
+    Dim n출력양식 As Integer
     Dim yyw As String
     Dim yyx As String
-    Dim yzg As Integer
-    Dim zax As Integer
+    Dim n선택품목코드 As Integer
+    Dim n품목순번 As Integer
     Dim zaz As Integer
     Dim zba As Integer
-    Dim zcc As String = "ITEMWON조건" '출력조건 설정키
-    Dim zcd As String = "------"      '출력조건 기본값
+    Dim s출력조건키 As String = "ITEMWON조건" '출력조건 설정키
+    Dim s출력조건기본값 As String = "------"      '출력조건 기본값
     ''' <summary>
     ''' The six-character +/- option string as read at load. Closing compares against it so the
     ''' config is written only when a checkbox changed.
     ''' </summary>
-    Dim zce As String
+    Dim s출력조건 As String
 
     ''' <summary>
     ''' Writes one "+" or "-" per checkbox, in the same order that load reads positions 1 to 6.
@@ -57,14 +57,14 @@ Partial Public Class ITEMWON
         wClose &= StrIF(ck오늘.Checked, "+", "-")
         wClose &= StrIF(ck계정색상표시.Checked, "+", "-")
 
-        If zce <> wClose Then
-            cfg(zcc, wClose)
+        If s출력조건 <> wClose Then
+            cfg(s출력조건키, wClose)
         End If
 
         ' Abort runs whenever a thread was ever started, even a finished one. On .NET Framework,
         ' aborting a thread that has already ended has no effect.
-        If Not (yyk Is Nothing) Then '----------------------=> 쓰레드가 종료되지않아서 프로세서 점유
-            yyk.Abort()
+        If Not (th품목원장 Is Nothing) Then '----------------------=> 쓰레드가 종료되지않아서 프로세서 점유
+            th품목원장.Abort()
         End If
     End Sub
 
@@ -80,7 +80,7 @@ Partial Public Class ITEMWON
             Me.BackColor = cfg메뉴바탕색 : F버튼색상처리(Me.BackColor, bt복수품목선택, bt양식변경, bt품목선택, bt인쇄, bt종료)
         End If
 
-        yyi = New Object() {ck금액표시, ck단가, ck거래내역없어도인쇄, ck현장인쇄, ck계정색상표시}
+        a옵션체크목록 = New Object() {ck금액표시, ck단가, ck거래내역없어도인쇄, ck현장인쇄, ck계정색상표시}
 
         bt양식변경.Enabled = ChkPass("CH", 70, "")
         cb출력양식.DataSource = New String() {"전표형식", "계산서 형식", "세로형식", "인수증형식", "목록출력 형식"}
@@ -94,20 +94,20 @@ Partial Public Class ITEMWON
             i = 1
         End If
 
-        ' Items is 0-based, so number 3 shows "세로형식". yyv keeps the 1-based number.
-        cb출력양식.Text = CStr(cb출력양식.Items(i - 1)) : yyv = i
+        ' Items is 0-based, so number 3 shows "세로형식". n출력양식 keeps the 1-based number.
+        cb출력양식.Text = CStr(cb출력양식.Items(i - 1)) : n출력양식 = i
 
         '출력조건
-        zce = cfgRead(zcc, zcd, "")
-        ' An empty stored value falls back to zcd. A string shorter than six characters leaves the
+        s출력조건 = cfgRead(s출력조건키, s출력조건기본값, "")
+        ' An empty stored value falls back to s출력조건기본값. A string shorter than six characters leaves the
         ' checkboxes for the missing positions unchecked, because only "+" checks them.
-        If zce = "" Then zce = zcd
-        ck단가.Checked = BooIF(SUBS(zce, 1, 1) = "+", True, False)
-        ck금액표시.Checked = BooIF(SUBS(zce, 2, 1) = "+", True, False)
-        ck거래내역없어도인쇄.Checked = BooIF(SUBS(zce, 3, 1) = "+", True, False)
-        ck현장인쇄.Checked = BooIF(SUBS(zce, 4, 1) = "+", True, False)
-        ck오늘.Checked = BooIF(SUBS(zce, 5, 1) = "+", True, False)
-        ck계정색상표시.Checked = BooIF(SUBS(zce, 6, 1) = "+", True, False)
+        If s출력조건 = "" Then s출력조건 = s출력조건기본값
+        ck단가.Checked = BooIF(SUBS(s출력조건, 1, 1) = "+", True, False)
+        ck금액표시.Checked = BooIF(SUBS(s출력조건, 2, 1) = "+", True, False)
+        ck거래내역없어도인쇄.Checked = BooIF(SUBS(s출력조건, 3, 1) = "+", True, False)
+        ck현장인쇄.Checked = BooIF(SUBS(s출력조건, 4, 1) = "+", True, False)
+        ck오늘.Checked = BooIF(SUBS(s출력조건, 5, 1) = "+", True, False)
+        ck계정색상표시.Checked = BooIF(SUBS(s출력조건, 6, 1) = "+", True, False)
 
         ' When VIP유료(False) is False, site printing is forced off and locked, overriding the saved
         ' option.
@@ -165,23 +165,23 @@ Partial Public Class ITEMWON
             Try
 
             lv복수품목.Items.Clear()
-            For zax = 0 To al품목코드기억.Count - 1
-                yzg = CInt(al품목코드기억(zax))
+            For n품목순번 = 0 To al품목코드기억.Count - 1
+                n선택품목코드 = CInt(al품목코드기억(n품목순번))
                 ' Only the first code fills the name and spec boxes and enables printing.
-                If zax = 0 Then
-                    tb품명.Text = ItemReadFast(oleCon, "PRTNAME", yzg, False, False)
-                    tb규격.Text = ItemReadFast(oleCon, "PRTSPEC", yzg, False, False)
+                If n품목순번 = 0 Then
+                    tb품명.Text = ItemReadFast(oleCon, "PRTNAME", n선택품목코드, False, False)
+                    tb규격.Text = ItemReadFast(oleCon, "PRTSPEC", n선택품목코드, False, False)
                     bt인쇄.Enabled = True
                 End If
 
-                lv복수품목.Items.Add(ItemReadFast(oleCon, "PRTSERIAL", yzg, False, False))
-                lv복수품목.Items(zax).SubItems.Add(ItemReadFast(oleCon, "PRTNAME", yzg, False, False))
-                lv복수품목.Items(zax).SubItems.Add(ItemReadFast(oleCon, "PRTSPEC", yzg, False, False))
+                lv복수품목.Items.Add(ItemReadFast(oleCon, "PRTSERIAL", n선택품목코드, False, False))
+                lv복수품목.Items(n품목순번).SubItems.Add(ItemReadFast(oleCon, "PRTNAME", n선택품목코드, False, False))
+                lv복수품목.Items(n품목순번).SubItems.Add(ItemReadFast(oleCon, "PRTSPEC", n선택품목코드, False, False))
                 ' The fourth column of a preloaded row holds the item code as text. Rows from
                 ' SEL_ITEM carry that form's column 6 there instead.
-                lv복수품목.Items(zax).SubItems.Add(CStr(yzg))
+                lv복수품목.Items(n품목순번).SubItems.Add(CStr(n선택품목코드))
 
-                lv복수품목.Items(zax).Checked = True
+                lv복수품목.Items(n품목순번).Checked = True
                 bt인쇄.Focus()
             Next
             Finally
@@ -189,7 +189,7 @@ Partial Public Class ITEMWON
             End Try
         End If
 
-        yyj = True
+        is로드완료 = True
 
         ck옵션_CheckedChanged(a, b) : ck오늘_CheckedChanged(a, b)
     End Sub
@@ -206,7 +206,7 @@ Partial Public Class ITEMWON
         If bt종료.Text.Trim = "종료" Then
             Me.Close()
         Else
-            yyk.Abort()
+            th품목원장.Abort()
             F작업모드(False)
         End If
     End Sub
@@ -238,14 +238,14 @@ Partial Public Class ITEMWON
         Dim yySnd As Integer
 
         F진행표시()
-        ' Elapsed seconds since yyn. Example: start 100 and now 165 pass 65 to ToTIME; zero leaves
+        ' Elapsed seconds since n시작초. Example: start 100 and now 165 pass 65 to ToTIME; zero leaves
         ' the label unchanged.
-        yySnd = ToSECOND(Now) - yyn
+        yySnd = ToSECOND(Now) - n시작초
         If yySnd > 0 Then
             lbTIME.Text = ToTIME(CInt(yySnd), False)
         End If
 
-        If yym = True Then
+        If is출력완료 = True Then
             F작업모드(False)
             ' A modal caller gets frm as a dialog. Otherwise, when the 멀티자료창모드 setting is 0, frm
             ' becomes an MDI child of n메인폼 before Show.
@@ -260,25 +260,25 @@ Partial Public Class ITEMWON
     End Sub
 
     Private Sub F진행표시()
-        ' Returns early when yyl exceeds Maximum, since setting Value above it would throw, and
-        ' when Maximum is zero, which would divide by zero. Example: yyl 30 of 120 shows 25%.
-        If PBar1.Maximum <= 0 Or yyl > PBar1.Maximum Then Return
+        ' Returns early when n진행값 exceeds Maximum, since setting Value above it would throw, and
+        ' when Maximum is zero, which would divide by zero. Example: n진행값 30 of 120 shows 25%.
+        If PBar1.Maximum <= 0 Or n진행값 > PBar1.Maximum Then Return
 
-        PBar1.Value = yyl
+        PBar1.Value = n진행값
         lbPer.Text = ROUND(CDec(PBar1.Value / PBar1.Maximum * 100), 1) & "%"
     End Sub
 
     Private Sub F작업모드(ByVal a As Boolean)
         ' A argument of True means running: start the timer, lock the inputs, record the start
-        ' time and caption the button "취소". False reverses all of this. yym is cleared in both
+        ' time and caption the button "취소". False reverses all of this. is출력완료 is cleared in both
         ' cases.
-        yym = False
+        is출력완료 = False
         Timer1.Enabled = a
         bt인쇄.Enabled = Not a : lv복수품목.Enabled = Not a : bt복수품목선택.Enabled = Not a : gb품목입력.Enabled = Not a
         gb출력기간.Enabled = Not a : gb양식선택.Enabled = Not a : gb출력조건.Enabled = Not a
 
         If a = True Then
-            yyn = ToSECOND(Now)
+            n시작초 = ToSECOND(Now)
             bt종료.Text = "취소"
         Else
             Me.Cursor = Cursors.Arrow
@@ -287,7 +287,7 @@ Partial Public Class ITEMWON
 
         End If
         F라이트제한()
-        yyl = 0
+        n진행값 = 0
         F진행표시()
     End Sub
 
@@ -332,6 +332,6 @@ Partial Public Class ITEMWON
         F작업모드(True)
         frm = New frmPRINT()
         al독립폼.Add(New Object() {frm, ""})
-        yyk = New Threading.Thread(AddressOf F품목원장) : yyk.Start()
+        th품목원장 = New Threading.Thread(AddressOf F품목원장) : th품목원장.Start()
     End Sub
 End Class

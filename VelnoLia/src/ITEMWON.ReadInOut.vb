@@ -9,12 +9,12 @@ Partial Public Class ITEMWON
     ''' Branch code in use: 0 means all branches, otherwise the OUTARR entry at the combo index; it
     ''' feeds the SQL text and the final row test.
     ''' </summary>
-    Private yzd As Integer
-    Private yzh As Integer
-    Private yzi As Integer
-    Private yzj As Integer
-    Private yzl As Decimal
-    Private yzm As Decimal
+    Private n지점코드 As Integer
+    Private n입출구분 As Integer
+    Private n출고지점 As Integer
+    Private n입고지점 As Integer
+    Private d원가 As Decimal
+    Private d원가2 As Decimal
     Private yzt() As String
     Private yzu() As String
     Private yzv() As String
@@ -71,7 +71,7 @@ Partial Public Class ITEMWON
     ''' Must already hold a view whose table has the columns read below; its RowFilter is replaced
     ''' on every call.
     ''' </summary>
-    Private zbw As DataView
+    Private dv판매목록 As DataView
 
     ''' <summary>
     ''' iJEPNO is joined into the SQL text as a number, while JEPCODE and PCODE go in as positional
@@ -124,7 +124,7 @@ Partial Public Class ITEMWON
         zbl = 0
 
         If cb지점.SelectedIndex = 0 Then  '모든지점의 합이면
-            yzd = 0
+            n지점코드 = 0
 
             ' Collects every positive branch code in OUTARR slots 1 to 300 into a comma-joined
             ' list for the IN clauses.
@@ -187,14 +187,14 @@ Partial Public Class ITEMWON
 
             ' For a single branch, the code comes from OUTARR at the combo's index, so list order
             ' and OUTARR slots must line up.
-            yzd = OUTARR(cb지점.SelectedIndex)
+            n지점코드 = OUTARR(cb지점.SelectedIndex)
 
 
             SQL = "SELECT JEPSELLIST.*, ITEMSTOCK.STOCKIDX, OUTSTOCKNO, OUTKIND, WONGA, DANGA, PYUN, WONGA2, DANGA2 " &
                   "FROM JEPSELLIST, ITEMINOUT, ITEMSTOCK " &
                   "WHERE JEPSELLIST.JEPCODE = ? AND JEPSELLNO = " & CStr(iJEPNO) & " " &
                           "AND JEPSELLIST.JEPCODE = ITEMINOUT.JEPCODE AND JEPSELLIST.JEPSELLNO = ITEMINOUT.JEPSELLNO AND JEPSELLIST.JEPSELLIDX = ITEMINOUT.JEPSELLIDX AND ITEMSTOCK.STOCKSEQ = ITEMINOUT.STOCKSEQ " &
-                          "AND INPUTPOS = " & CStr(yzd)
+                          "AND INPUTPOS = " & CStr(n지점코드)
             adpt = New OleDbDataAdapter(SQL, conn)
             adpt.SelectCommand.Parameters.AddWithValue("@JEPCODE", If(sJEPCODE, ""))
             dt출고 = New DataTable
@@ -204,7 +204,7 @@ Partial Public Class ITEMWON
                   "FROM JEPSELLIST, ITEMINOUT, ITEMSTOCK " &
                   "WHERE JEPSELLIST.JEPCODE = ? AND JEPSELLNO = " & CStr(iJEPNO) & " " &
                           "AND JEPSELLIST.JEPCODE = ITEMINOUT.JEPCODE AND JEPSELLIST.JEPSELLNO = ITEMINOUT.JEPSELLNO AND JEPSELLIST.JEPSELLIDX = ITEMINOUT.JEPSELLIDX AND ITEMSTOCK.STOCKSEQ = ITEMINOUT.STOCKSEQ " &
-                          "AND IPGO = " & CStr(yzd)
+                          "AND IPGO = " & CStr(n지점코드)
             adpt = New OleDbDataAdapter(SQL, conn)
             adpt.SelectCommand.Parameters.AddWithValue("@JEPCODE", If(sJEPCODE, ""))
             dt입고 = New DataTable
@@ -215,10 +215,10 @@ Partial Public Class ITEMWON
             ' destination and also matches INPUTPOS and PCODE.
             SQL = "SELECT JEPSELLIST.*, ITEMSTOCK.STOCKIDX, OUTSTOCKNO, OUTKIND, WONGA, DANGA, PYUN, WONGA2, DANGA2 " &
                   "FROM JEPSELLIST, ITEMINOUT, ITEMSTOCK " &
-                  "WHERE JEPSELLIST.JEPCODE = ? AND (CHULGO = " & CStr(yzd) & " OR IPGO = " & CStr(yzd) & ") " &
+                  "WHERE JEPSELLIST.JEPCODE = ? AND (CHULGO = " & CStr(n지점코드) & " OR IPGO = " & CStr(n지점코드) & ") " &
                           "AND JEPSELLNO = " & CStr(iJEPNO) & " " &
                           "AND JEPSELLIST.JEPCODE = ITEMINOUT.JEPCODE AND JEPSELLIST.JEPSELLNO = ITEMINOUT.JEPSELLNO AND JEPSELLIST.JEPSELLIDX = ITEMINOUT.JEPSELLIDX AND ITEMSTOCK.STOCKSEQ = ITEMINOUT.STOCKSEQ " &
-                          "AND PCODE = ? AND INPUTPOS = " & CStr(yzd) & " " &
+                          "AND PCODE = ? AND INPUTPOS = " & CStr(n지점코드) & " " &
                   "ORDER BY JEPSELLIDX"
         End If
 
@@ -238,7 +238,7 @@ Partial Public Class ITEMWON
         adpt.SelectCommand.Parameters.AddWithValue("@PCODE", If(yyw, ""))
         adpt.Fill(dtINOUT)
 
-        ' Every query has run by now, and the rest works only on the in-memory tables and zbw.
+        ' Every query has run by now, and the rest works only on the in-memory tables and dv판매목록.
         Finally
             conn.Close()
         End Try
@@ -248,94 +248,94 @@ Partial Public Class ITEMWON
 
                 ' The JEPINOUT kind picks the branch of each Select below; kinds not listed leave
                 ' the totals unchanged.
-                yzh = CInt(.Item("JEPINOUT"))
-                yzl = CDec(.Item("WONGA"))
-                yzm = CDec(.Item("WONGA2"))
+                n입출구분 = CInt(.Item("JEPINOUT"))
+                d원가 = CDec(.Item("WONGA"))
+                d원가2 = CDec(.Item("WONGA2"))
 
-                Select Case yzh
+                Select Case n입출구분
                     Case 1, 3
                         ' Kinds 1 and 3 with negative WONGA are skipped when svBANIB = 1. Example:
                         ' WONGA -500 leaves zbk as is when svBANIB is 1, and adds 500 when it is
                         ' 0.
-                        If yzl < 0 And svBANIB = 1 Then
+                        If d원가 < 0 And svBANIB = 1 Then
                         Else
-                            zbk -= yzl
+                            zbk -= d원가
                         End If
                     Case 17, 99
-                        zbk -= yzl
+                        zbk -= d원가
                     Case 2, 4, 10, 15, 16, 18
-                        zbk += yzl
+                        zbk += d원가
                 End Select
 
                 ' For all branches, the sign depends only on the kind, since moves between
                 ' branches are all inside the total.
                 If cb지점.SelectedIndex = 0 Then  '모든지점의 합이면
-                    Select Case yzh
+                    Select Case n입출구분
                         Case 18, 19, 22, 98
-                            zbl -= yzl
+                            zbl -= d원가
                         Case 17, 20, 23, 27
-                            zbl += yzl
+                            zbl += d원가
                     End Select
                 Else  '전체 지점이 아니면
                     ' For one branch, a row counts as leaving when CHULGO matches and as arriving
-                    ' when IPGO matches. Kind 26 with both equal to yzd, WONGA 300: -300 then
+                    ' when IPGO matches. Kind 26 with both equal to n지점코드, WONGA 300: -300 then
                     ' +300, net 0.
-                    yzi = CInt(.Item("CHULGO"))
-                    yzj = CInt(.Item("IPGO"))
+                    n출고지점 = CInt(.Item("CHULGO"))
+                    n입고지점 = CInt(.Item("IPGO"))
 
-                    If yzi = yzd Then
-                        Select Case yzh
+                    If n출고지점 = n지점코드 Then
+                        Select Case n입출구분
                             Case 18, 19, 22, 26, 98
-                                zbl -= yzl
+                                zbl -= d원가
                             Case 17, 23, 27
-                                zbl += yzl
+                                zbl += d원가
                         End Select
                     End If
-                    If yzj = yzd Then
-                        Select Case yzh
+                    If n입고지점 = n지점코드 Then
+                        Select Case n입출구분
                             Case 20, 26
-                                zbl += yzl
+                                zbl += d원가
                         End Select
                     End If
                 End If
 
                 ' This repeats the zbk and zbl rules, but with WONGA2 added to zbo. A change to
                 ' one rule set needs the same change here.
-                Select Case yzh
+                Select Case n입출구분
                     Case 1, 3
-                        If yzl < 0 And svBANIB = 1 Then
+                        If d원가 < 0 And svBANIB = 1 Then
                         Else
-                            zbo -= yzm
+                            zbo -= d원가2
                         End If
                     Case 17, 99
-                        zbo -= yzm
+                        zbo -= d원가2
                     Case 2, 4, 10, 15, 16, 18
-                        zbo += yzm
+                        zbo += d원가2
                 End Select
 
                 If cb지점.SelectedIndex = 0 Then  '모든지점의 합이면
-                    Select Case yzh
+                    Select Case n입출구분
                         Case 18, 19, 22, 98
-                            zbo -= yzm
+                            zbo -= d원가2
                         Case 17, 20, 23, 27
-                            zbo += yzm
+                            zbo += d원가2
                     End Select
                 Else  '전체 지점이 아니면
-                    yzi = CInt(.Item("CHULGO"))
-                    yzj = CInt(.Item("IPGO"))
+                    n출고지점 = CInt(.Item("CHULGO"))
+                    n입고지점 = CInt(.Item("IPGO"))
 
-                    If yzi = yzd Then
-                        Select Case yzh
+                    If n출고지점 = n지점코드 Then
+                        Select Case n입출구분
                             Case 18, 19, 22, 26, 98
-                                zbo -= yzm
+                                zbo -= d원가2
                             Case 17, 23, 27
-                                zbo += yzm
+                                zbo += d원가2
                         End Select
                     End If
-                    If yzj = yzd Then
-                        Select Case yzh
+                    If n입고지점 = n지점코드 Then
+                        Select Case n입출구분
                             Case 20, 26
-                                zbo += yzm
+                                zbo += d원가2
                         End Select
                     End If
                 End If
@@ -351,16 +351,16 @@ Partial Public Class ITEMWON
         Erase zar
 
         ' The filter compares JEPSELLNO as a number, so only this voucher's rows stay in view.
-        zbw.RowFilter = "JEPSELLNO = " & CStr(iJEPNO)
+        dv판매목록.RowFilter = "JEPSELLNO = " & CStr(iJEPNO)
 
-        For i = 0 To zbw.Count - 1
-            With zbw(i)
+        For i = 0 To dv판매목록.Count - 1
+            With dv판매목록(i)
 
-                yyl = yyl + 1
+                n진행값 = n진행값 + 1
 
-                ' With yzd 0 every row is kept; otherwise a row stays only if the branch is its
+                ' With n지점코드 0 every row is kept; otherwise a row stays only if the branch is its
                 ' source or destination.
-                If yzd = 0 Or yzd = .Item("CHULGO") Or yzd = .Item("IPGO") Then  '모든 지점의 합이거나 같으면
+                If n지점코드 = 0 Or n지점코드 = .Item("CHULGO") Or n지점코드 = .Item("IPGO") Then  '모든 지점의 합이거나 같으면
 
                     ' Entry k of every list describes the same row, so all of these adds must stay
                     ' together and in step.
@@ -368,7 +368,7 @@ Partial Public Class ITEMWON
                     AADD(zan, CInt(.Item("CHULGO")))
                     AADD(zao, CInt(.Item("IPGO")))
                     ' Columns 0 to 2 are read by position, so they depend on the column order of
-                    ' zbw's table.
+                    ' dv판매목록's table.
                     arrStrADD(yzu, NullToStr(.Item(0)))
                     arrStrADD(yzx, NullToStr(.Item(1)))
                     arrStrADD(yzy, NullToStr(.Item(2)))
