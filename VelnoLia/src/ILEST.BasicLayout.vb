@@ -5,7 +5,7 @@ Partial Public Class ILEST
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds the printed sheet in myFps and then hands a clone of it to vxk. Rows 0 to 8 hold
+    ''' Builds the printed sheet in myFps and then hands a clone of it to frm인쇄. Rows 0 to 8 hold
     ''' the title, the supplier, the date, the customer and the column captions. Item rows are then
     ''' appended by the loop over Fps전표, and one totals row closes the list. The method leaves
     ''' early, restoring the arrow cursor, when the saved layout fails CHK_FORM or yields fewer than
@@ -41,16 +41,16 @@ Partial Public Class ILEST
             vy2 = util.STRT(tb제목.Text, "", "")
         End If
 
-        vxk.MeText양식여백 = vy2
-        vxk.Text = vy2 & "" & mCustName & "" & util.STRT(mDate, "", "") & "" & util.STRZERO(mJunNo, 3)
-        vxk.Title = vxk.Text
+        frm인쇄.MeText양식여백 = vy2
+        frm인쇄.Text = vy2 & "" & mCustName & "" & util.STRT(mDate, "", "") & "" & util.STRZERO(mJunNo, 3)
+        frm인쇄.Title = frm인쇄.Text
 
         ' In the layout string the first two characters give the column count. Column i takes a
         ' two-digit catalogue index starting at character i*4-1, so columns 1, 2 and 3 read
         ' characters 3–4, 7–8 and 11–12.
         Dim drFld As Integer = Val(util.SUBS(sCfgRead, 1, 2))
         ' CHK_FORM compares the count with the catalogue's upper bound. On failure the method
-        ' returns before vxk's field table is touched.
+        ' returns before frm인쇄's field table is touched.
         If Not FreeFormUtil.CHK_FORM(drFld, vy.GetUpperBound(0), sCfgRead, "") Then
             Me.Cursor = Cursors.Arrow
             Exit Sub
@@ -58,32 +58,32 @@ Partial Public Class ILEST
 
         ' spFIELD gets one row per printed column with five slots: caption, alignment marker,
         ' catalogue column 5, field key, and the zero-based catalogue index vsub-1.
-        ReDim vxk.spFIELD(drFld - 1, 4) : myFps.ColumnCount = drFld
+        ReDim frm인쇄.spFIELD(drFld - 1, 4) : myFps.ColumnCount = drFld
         For i As Integer = 1 To drFld
             Dim vsub As Integer = Val(util.SUBS(sCfgRead, i * 4 - 1, 2))
-            vxk.spFIELD(i - 1, 0) = vy(vsub, 1)
+            frm인쇄.spFIELD(i - 1, 0) = vy(vsub, 1)
             myFps.ColumnHeader.Cells(0, i - 1).Text = vy(vsub, 1)  '//필드명
             myFps.ColumnHeader.Cells(0, i - 1).HorizontalAlignment = CellHorizontalAlignment.Center
             ' The first column always gets the marker that the row loop treats as left alignment,
             ' whatever the catalogue holds.
             If i = 1 Then
-                vxk.spFIELD(i - 1, 1) = ""
+                frm인쇄.spFIELD(i - 1, 1) = ""
             Else
-                vxk.spFIELD(i - 1, 1) = vy(vsub, 4)
+                frm인쇄.spFIELD(i - 1, 1) = vy(vsub, 4)
             End If
-            vxk.spFIELD(i - 1, 2) = vy(vsub, 5)
-            vxk.spFIELD(i - 1, 3) = vy(vsub, 2)
-            vxk.spFIELD(i - 1, 4) = vsub - 1
+            frm인쇄.spFIELD(i - 1, 2) = vy(vsub, 5)
+            frm인쇄.spFIELD(i - 1, 3) = vy(vsub, 2)
+            frm인쇄.spFIELD(i - 1, 4) = vsub - 1
         Next i
         ' This call runs before the caption loop that reads spFIELD항목변경, so any overrides it sets
         ' appear in the headers.
-        vxk.F항목변경값불러오기(drCfg, 0)
+        frm인쇄.F항목변경값불러오기(drCfg, 0)
 
         For i As Integer = 0 To myFps.ColumnCount - 1
-            myFps.ColumnHeader.Cells(0, i).Text = vxk.spFIELD(i, 0)
+            myFps.ColumnHeader.Cells(0, i).Text = frm인쇄.spFIELD(i, 0)
             ' The Length check keeps an empty override array from being indexed. A column keeps
             ' its catalogue caption unless its override entry is non-blank.
-            If vxk.spFIELD항목변경.Length > 0 AndAlso vxk.spFIELD항목변경(i) <> "" Then myFps.ColumnHeader.Cells(0, i).Text = vxk.spFIELD항목변경(i)
+            If frm인쇄.spFIELD항목변경.Length > 0 AndAlso frm인쇄.spFIELD항목변경(i) <> "" Then myFps.ColumnHeader.Cells(0, i).Text = frm인쇄.spFIELD항목변경(i)
             myFps.ColumnHeader.Cells(0, i).HorizontalAlignment = CellHorizontalAlignment.Center
         Next
 
@@ -115,14 +115,14 @@ Partial Public Class ILEST
         ' The date cell takes the supplier cell's font so that both halves of row 2 match.
         myFps.Cells(2, 4).Font = myFps.Cells(2, 0).Font
         ' SelectedIndex is zero-based, so the first list entry maps to Case 1. Cases 4 to 6 also
-        ' switch off vxk's print-time stamp, while cases 1 to 3 leave it as it was.
+        ' switch off frm인쇄's print-time stamp, while cases 1 to 3 leave it as it was.
         Select Case cb일자표시.SelectedIndex + 1
             Case 1 : myFps.Cells(2, 4).Text = util.YEAR4(mDate) & "" & util.YOIL(util.CTOD(mDate), False) & "" & util.STRT(mDate, "", "") & "" & util.STRZERO(mJunNo, 3)
             Case 2 : myFps.Cells(2, 4).Text = util.SUBS(util.YEAR4(mDate), 1, 4) & "" & util.SUBS(util.YEAR4(mDate), 6, 2) & ""
             Case 3 : myFps.Cells(2, 4).Text = util.SUBS(util.YEAR4(mDate), 1, 4) & ""
-            Case 4 : myFps.Cells(2, 4).Text = "" : vxk.is인쇄일시표시 = False
-            Case 5 : myFps.Cells(2, 4).Text = "" : vxk.is인쇄일시표시 = False
-            Case 6 : myFps.Cells(2, 4).Text = util.YEAR4(mDate) & "" & util.YOIL(util.CTOD(mDate), False) & "" : vxk.is인쇄일시표시 = False
+            Case 4 : myFps.Cells(2, 4).Text = "" : frm인쇄.is인쇄일시표시 = False
+            Case 5 : myFps.Cells(2, 4).Text = "" : frm인쇄.is인쇄일시표시 = False
+            Case 6 : myFps.Cells(2, 4).Text = util.YEAR4(mDate) & "" & util.YOIL(util.CTOD(mDate), False) & "" : frm인쇄.is인쇄일시표시 = False
         End Select
         ' A top border across every column of row 3 separates the customer line from the block
         ' above.
@@ -154,27 +154,27 @@ Partial Public Class ILEST
         For i As Integer = 0 To myFps.ColumnCount - 1
 
             myFps.Columns.Get(i).CellType = util_Farpoint.TxtCell
-            myFps.Cells(8, i).Text = vxk.spFIELD(i, 0)
-            If vxk.spFIELD항목변경.Length > 0 AndAlso vxk.spFIELD항목변경(i) <> "" Then myFps.Cells(8, i).Text = vxk.spFIELD항목변경(i)
+            myFps.Cells(8, i).Text = frm인쇄.spFIELD(i, 0)
+            If frm인쇄.spFIELD항목변경.Length > 0 AndAlso frm인쇄.spFIELD항목변경(i) <> "" Then myFps.Cells(8, i).Text = frm인쇄.spFIELD항목변경(i)
             myFps.Cells(8, i).BackColor = Color.WhiteSmoke
             myFps.Cells(8, i).HorizontalAlignment = CellHorizontalAlignment.Center
         Next
-        vxk.is견적서 = True : vxk.is그리드 = False
-        If InWorkKind = 13 Then vxk.is발주서 = True
-        vxk.is엑셀헤더표시 = False
+        frm인쇄.is견적서 = True : frm인쇄.is그리드 = False
+        If InWorkKind = 13 Then frm인쇄.is발주서 = True
+        frm인쇄.is엑셀헤더표시 = False
         ' Row index 9 is the row just after the caption row 8.
-        vxk.arr자동줄연동 = New Integer() {9, -1}
-        vxk.is공급자인쇄 = True
-        ' vxk's own sheet is swapped for a clone of myFps. All later writes go through
+        frm인쇄.arr자동줄연동 = New Integer() {9, -1}
+        frm인쇄.is공급자인쇄 = True
+        ' frm인쇄's own sheet is swapped for a clone of myFps. All later writes go through
         ' fp.Sheets(0), not myFps, and that sheet is the clone when fpS was the only sheet.
-        vxk.fp.Sheets.Remove(vxk.fpS)
-        vxk.fp.Sheets.Add(fpUTIL.fpClone(myFps))
-        vxk.c환경폭디폴트 = ""
-        vxk.c환경줄디폴트 = ""
-        vxk.c환경폰트디폴트 = ""
-        vxk.c도장디폴트 = ""
+        frm인쇄.fp.Sheets.Remove(frm인쇄.fpS)
+        frm인쇄.fp.Sheets.Add(fpUTIL.fpClone(myFps))
+        frm인쇄.c환경폭디폴트 = ""
+        frm인쇄.c환경줄디폴트 = ""
+        frm인쇄.c환경폰트디폴트 = ""
+        frm인쇄.c도장디폴트 = ""
         ' The fax number comes from the customer record keyed by mCust.
-        vxk.c팩스번호 = DBUtil.GuraeRead("", mCust, False, False)
+        frm인쇄.c팩스번호 = DBUtil.GuraeRead("", mCust, False, False)
 
         ' These are running totals: vgsu for quantity, vgdan for amount, vgagm for tax, and vgban
         ' and vgban3 for conversions 2 and 5. vgno numbers the printed rows.
@@ -272,18 +272,18 @@ Partial Public Class ILEST
 
             ' Rows with an item code of 0 or less can still count in the totals but print no row.
             If vITCode > 0 Then
-                With vxk.fp.Sheets(0)
+                With frm인쇄.fp.Sheets(0)
                     .RowCount += 1
                     Dim vrow As Integer = .RowCount - 1
-                    For i As Integer = 0 To vxk.spFIELD.GetUpperBound(0)
+                    For i As Integer = 0 To frm인쇄.spFIELD.GetUpperBound(0)
                         ' The alignment marker stored from catalogue column 4 decides left or
                         ' right alignment for each cell.
-                        If vxk.spFIELD(i, 1) = "" Then
+                        If frm인쇄.spFIELD(i, 1) = "" Then
                             .Cells(vrow, i).HorizontalAlignment = CellHorizontalAlignment.Left
                         Else
                             .Cells(vrow, i).HorizontalAlignment = CellHorizontalAlignment.Right
                         End If
-                        Dim vfld As String = vxk.spFIELD(i, 3)
+                        Dim vfld As String = frm인쇄.spFIELD(i, 3)
                         Select Case vfld
                             Case ""
                                 .Cells(vrow, i).Text = util.YEAR4(mDate)
@@ -425,7 +425,7 @@ Partial Public Class ILEST
 
         '//합계표시 //20090702
         '//부가세 단위 PICGUM
-        With vxk.fp.Sheets(0)
+        With frm인쇄.fp.Sheets(0)
             ' The totals row is appended directly after the last printed item row.
             .RowCount += 1 : Dim vRow As Integer = .RowCount - 1
             ' This branch writes the quantity total to fixed column 6 and the amount total to the
@@ -449,7 +449,7 @@ Partial Public Class ILEST
                 ' P합계표시 runs after the 60 extra rows are added, so it works on the enlarged sheet,
                 ' starting from row 9.
                 .RowCount += 60
-                Call vxk.P합계표시(False, False, "", 9, False, 1, False)
+                Call frm인쇄.P합계표시(False, False, "", 9, False, 1, False)
                 ' When ck합계표시 is unchecked, header rows 4 to 6 show zero formatted with xxPICGUM
                 ' instead of the sums.
                 If ck합계표시.Checked Then
@@ -469,20 +469,20 @@ Partial Public Class ILEST
         End With
         ' When ck적요 is checked and that column exists, its caption is overwritten in both the
         ' column header and row 8.
-        If ck적요.Checked AndAlso vxk.pos체크("", True) > -1 Then
-            vxk.fp.Sheets(0).ColumnHeader.Cells(0, vxk.pos("", True)).Text = ""
-            vxk.fp.Sheets(0).Cells(8, vxk.pos("", True)).Text = ""
+        If ck적요.Checked AndAlso frm인쇄.pos체크("", True) > -1 Then
+            frm인쇄.fp.Sheets(0).ColumnHeader.Cells(0, frm인쇄.pos("", True)).Text = ""
+            frm인쇄.fp.Sheets(0).Cells(8, frm인쇄.pos("", True)).Text = ""
         End If
         ' The cursor is reset before printing or before the modal preview opens.
         Me.Cursor = Cursors.Arrow
 
-        ' vws chooses direct printing. Otherwise ShowDialog opens the preview and blocks until
+        ' is즉시인쇄 chooses direct printing. Otherwise ShowDialog opens the preview and blocks until
         ' it is closed.
-        If vws Then
-            vxk.F즉시인쇄()
+        If is즉시인쇄 Then
+            frm인쇄.F즉시인쇄()
         Else
 
-            vxk.ShowDialog()
+            frm인쇄.ShowDialog()
         End If
 
     End Sub

@@ -21,12 +21,12 @@ Partial Public Class ILEST
             Exit Sub
         End If
 
-        vxk = New frmPRINT
+        frm인쇄 = New frmPRINT
 
-        al독립폼.Add(New Object() {vxk, ""})
+        al독립폼.Add(New Object() {frm인쇄, ""})
 
-        vxk.fp.OpenExcel(vCaption & ".XLS")
-        With vxk.fp.Sheets(0)
+        frm인쇄.fp.OpenExcel(vCaption & ".XLS")
+        With frm인쇄.fp.Sheets(0)
             .Protect = True
             .DefaultStyle.Locked = True
             .DefaultStyle.CellType = TxtCell
@@ -36,15 +36,15 @@ Partial Public Class ILEST
 
         ' Sheets are removed from the last one down so the remaining indexes stay valid, and only
         ' sheet 0 survives.
-        For I = vxk.fp.Sheets.Count - 1 To 1 Step -1
-            vxk.fp.Sheets.RemoveAt(I)
+        For I = frm인쇄.fp.Sheets.Count - 1 To 1 Step -1
+            frm인쇄.fp.Sheets.RemoveAt(I)
         Next
 
         vLink = New OleDb.OleDbConnection(ConnStr)
         vLink.Open()
         Try
 
-        With vxk.fp.Sheets(0)
+        With frm인쇄.fp.Sheets(0)
             .Cells(rXLS(5), cXLS("A"), rXLS(18), cXLS("F")).CellType = TxtCell
             .Cells(rXLS(5), cXLS("A"), rXLS(18), cXLS("F")).HorizontalAlignment = CellHorizontalAlignment.Center
             ' With no selection SelectedIndex is -1, giving 0, so no case matches and the
@@ -105,27 +105,27 @@ Partial Public Class ILEST
             vLink.Close()
         End Try
         Page = 0
-        vxk.is그대로찍기모드 = True
-        vxk.is계산서 = True
+        frm인쇄.is그대로찍기모드 = True
+        frm인쇄.is계산서 = True
 
-        vxk.is인쇄일시표시 = False
-        vxk.Text = vCaption
+        frm인쇄.is인쇄일시표시 = False
+        frm인쇄.Text = vCaption
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
 
         ' Only a 직출력 setting of 0 makes the window an MDI child of n메인폼, and any other value
         ' leaves it top-level.
         If cfg숫자("직출력", "1", "") = 0 Then
-            vxk.MdiParent = n메인폼
+            frm인쇄.MdiParent = n메인폼
         End If
 
 
-        If vws = True Then
-            vxk.F즉시인쇄()
+        If is즉시인쇄 = True Then
+            frm인쇄.F즉시인쇄()
         Else
-            vxk.Show()
+            frm인쇄.Show()
         End If
 
-        ' This form closes, while vxk stays referenced from al독립폼.
+        ' This form closes, while frm인쇄 stays referenced from al독립폼.
         Me.Close()
 
     End Sub

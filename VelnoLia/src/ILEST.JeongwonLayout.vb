@@ -82,26 +82,26 @@ Partial Public Class ILEST
     ''' <summary>
     ''' Fills the template sheet's header rows 2 to 6, copies the positive rows of Fps전표 below row
     ''' 8, and sorts them. It then inserts a subtotal after each run of equal column-2 values,
-    ''' appends grand-total and tax rows, and either prints at once or shows vxk as a dialog.
+    ''' appends grand-total and tax rows, and either prints at once or shows frm인쇄 as a dialog.
     ''' </summary>
     Private Sub F정원특수서식()
         If d6(9696) Then
             Dim o As New 대용라벨_수주서
             Dim i As Integer
 
-            vxk.Text = sj(1822242)
-            vxk.Title = vxk.Text
-            vxk.is견적서 = True
-            vxk.is외곽선 = False
-            vxk.is그리드 = False
-            vxk.is공급자인쇄 = False
+            frm인쇄.Text = sj(1822242)
+            frm인쇄.Title = frm인쇄.Text
+            frm인쇄.is견적서 = True
+            frm인쇄.is외곽선 = False
+            frm인쇄.is그리드 = False
+            frm인쇄.is공급자인쇄 = False
             o.myDaeYongS.DefaultStyle.CellType = util_Farpoint.TxtCell
 
             ' util.prtASPACE pads each header line to width 45 before the closing text is added,
             ' so the column-0 labels line up.
             o.myDaeYongS.Cells(2, 0).Text = util.prtASPACE(sj(1822264) + mCustName, 45, sj(1822278)) & sj(1822284)
-            o.myDaeYongS.Cells(3, 0).Text = util.prtASPACE(sj(1822290) + vwz, 45, sj(1822308)) & sj(1822314)
-            o.myDaeYongS.Cells(4, 0).Text = util.prtASPACE(sj(1822320) + vxa, 45, sj(1822342)) & sj(1822348)
+            o.myDaeYongS.Cells(3, 0).Text = util.prtASPACE(sj(1822290) + s기타1, 45, sj(1822308)) & sj(1822314)
+            o.myDaeYongS.Cells(4, 0).Text = util.prtASPACE(sj(1822320) + s기타2, 45, sj(1822342)) & sj(1822348)
             o.myDaeYongS.Cells(5, 0).Text = util.prtASPACE(sj(1822354) + util.YEAR4(mDate) & sj(1822366) & util.YOIL(util.CTOD(mDate), False) & sj(1822372), 45, sj(1822378)) & sj(1822384)
             ' The header total is RSUMEX + RSUMVAT; for example, 100000 + 10000 is printed as
             ' 110000 in the xxPICGUM format.
@@ -123,19 +123,19 @@ Partial Public Class ILEST
                 o.myDaeYongS.Cells(8, i).Text = o.myDaeYongS.ColumnHeader.Cells(0, i).Text
             Next
 
-            ' The filled template replaces vxk.fpS, and the With block below works on
-            ' vxk.fp.Sheets(0).
-            vxk.fp.Sheets.Remove(vxk.fpS)
-            vxk.fp.Sheets.Add(fpUTIL.fpClone(o.myDaeYongS))
-            vxk.c환경폭디폴트 = sj(1822518)
-            vxk.c환경줄디폴트 = sj(1822576)
-            vxk.c환경폰트디폴트 = sj(1822640)
-            vxk.is스킨 = False
+            ' The filled template replaces frm인쇄.fpS, and the With block below works on
+            ' frm인쇄.fp.Sheets(0).
+            frm인쇄.fp.Sheets.Remove(frm인쇄.fpS)
+            frm인쇄.fp.Sheets.Add(fpUTIL.fpClone(o.myDaeYongS))
+            frm인쇄.c환경폭디폴트 = sj(1822518)
+            frm인쇄.c환경줄디폴트 = sj(1822576)
+            frm인쇄.c환경폰트디폴트 = sj(1822640)
+            frm인쇄.is스킨 = False
 
             Dim aa As Integer
             Dim bb As String
 
-            With vxk.fp.Sheets(0)
+            With frm인쇄.fp.Sheets(0)
 
                 ' Only rows whose value in the f전표.pos column is greater than 0 are copied. bb is
                 ' split, with util.SUBS(bb, 1, 8) going to column 2 (the group key) and the text
@@ -173,8 +173,8 @@ Partial Public Class ILEST
                 sortColumn(1) = New SortInfo(3, True, Comparer.Default)
                 sortColumn(2) = New SortInfo(4, True, Comparer.Default)
                 sortColumn(3) = New SortInfo(5, True, Comparer.Default)
-                .SortRows(9, vxk.fpS.RowCount - 9, sortColumn)
-                vxk.SortRows사용했다 = True
+                .SortRows(9, frm인쇄.fpS.RowCount - 9, sortColumn)
+                frm인쇄.SortRows사용했다 = True
 
                 Dim mPart, nPart As String
                 Dim mJukyo, nJukyo As String
@@ -263,20 +263,20 @@ Partial Public Class ILEST
                 .Cells(8, 0, .RowCount - 1, 0).Border = New LineBorder(Color.Black, 1, True, False, True, True)
             End With
 
-            ' vws chooses between sending the sheet straight to vxk.F즉시인쇄 and showing vxk modally.
-            If vws Then
-                vxk.F즉시인쇄()
+            ' is즉시인쇄 chooses between sending the sheet straight to frm인쇄.F즉시인쇄 and showing frm인쇄 modally.
+            If is즉시인쇄 Then
+                frm인쇄.F즉시인쇄()
             Else
-                vxk.ShowDialog()
+                frm인쇄.ShowDialog()
             End If
         End If
     End Sub
     ''' <summary>
-    ''' Stores the checkbox state through util.cfg as 1 or 0. Changes made while vwr is False are
+    ''' Stores the checkbox state through util.cfg as 1 or 0. Changes made while is로드완료 is False are
     ''' not stored.
     ''' </summary>
     Private Sub ck납품예정일_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ck납품예정일.CheckedChanged
-        If vwr = False Then Exit Sub
+        If is로드완료 = False Then Exit Sub
 
         If ck납품예정일.Checked Then
             util.cfg(sj(1822876), 1)

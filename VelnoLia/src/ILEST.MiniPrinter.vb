@@ -5,11 +5,11 @@ Partial Public Class ILEST
     ''' Used directly in F미니프린터_인쇄 without being created there, so it must already refer to a form
     ''' before the slip path runs.
     ''' </summary>
-    Dim vxk As frmPRINT
+    Dim frm인쇄 As frmPRINT
 
 
     ''' <summary>
-    ''' Builds either a card-receipt reprint or a slip sheet in vxk. For the slip it fills the
+    ''' Builds either a card-receipt reprint or a slip sheet in frm인쇄. For the slip it fills the
     ''' header, adds two rows per voucher line, then totals, payment, bank and footer rows, and
     ''' finally prints directly or shows the dialog depending on cfgFORMDIRECT.
     ''' </summary>
@@ -110,15 +110,15 @@ Partial Public Class ILEST
             End If
         End If
 
-        ' Sets vxk up as a mini-printer, estimate-style form without outline, grid or supplier
+        ' Sets frm인쇄 up as a mini-printer, estimate-style form without outline, grid or supplier
         ' block.
-        vxk.Text = "[납품서및 기타 구입]"
-        vxk.Title = vxk.Text
-        vxk.is견적서 = True
-        vxk.is외곽선 = False
-        vxk.is그리드 = False
-        vxk.is공급자인쇄 = False
-        vxk.is미니프린터 = True
+        frm인쇄.Text = "[납품서및 기타 구입]"
+        frm인쇄.Title = frm인쇄.Text
+        frm인쇄.is견적서 = True
+        frm인쇄.is외곽선 = False
+        frm인쇄.is그리드 = False
+        frm인쇄.is공급자인쇄 = False
+        frm인쇄.is미니프린터 = True
 
 
         FONT = New Font("HY궁서M", 18, FontStyle.Bold)
@@ -174,20 +174,20 @@ Partial Public Class ILEST
             ' centered for rows 1 to 8 only.
             .Cells(1, 1, 8, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center ' 14.11.11
 
-            ' Swaps vxk's sheet for the fpClone of the filled template; the With below then writes
-            ' into vxk.fp.Sheets(0).
-            vxk.fp.Sheets.Remove(vxk.fpS)
+            ' Swaps frm인쇄's sheet for the fpClone of the filled template; the With below then writes
+            ' into frm인쇄.fp.Sheets(0).
+            frm인쇄.fp.Sheets.Remove(frm인쇄.fpS)
 
-            vxk.fp.Sheets.Add(fpClone(Me.myMINIs))
+            frm인쇄.fp.Sheets.Add(fpClone(Me.myMINIs))
 
         End With ' myMINIs 2014.10.30
 
-        ' Clears vxk's width, line and font defaults and the skin before rows are added.
-        vxk.c환경폭디폴트 = ""
-        vxk.c환경줄디폴트 = ""
-        vxk.c환경폰트디폴트 = ""
-        vxk.is스킨 = False
-        With vxk.fp.Sheets(0)
+        ' Clears frm인쇄's width, line and font defaults and the skin before rows are added.
+        frm인쇄.c환경폭디폴트 = ""
+        frm인쇄.c환경줄디폴트 = ""
+        frm인쇄.c환경폰트디폴트 = ""
+        frm인쇄.is스킨 = False
+        With frm인쇄.fp.Sheets(0)
 
             ' Only voucher rows whose 부가세만 value is above zero print. Each one adds two slip rows,
             ' a name line and a detail line, and rows at zero or below are left out of the sums as
@@ -411,21 +411,21 @@ Partial Public Class ILEST
             .Cells(i, 0).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
             .Cells(i, 0).Text = "담당              확인              "
 
-        End With ' vxk.fp.Sheets(0)
+        End With ' frm인쇄.fp.Sheets(0)
 
         ' Restores the prompted globals so the one-off answers do not carry over to later prints.
         cfgFPJAN = cfgFPJAN리턴
         cfgDANGA_PR = cfgDANGA_PR리턴
 
-        vxk.F로딩초기화(False)
+        frm인쇄.F로딩초기화(False)
 
         ' Settings 0 and 2 print at once by calling the print button handler with placeholder
-        ' arguments; any other value opens vxk modally.
+        ' arguments; any other value opens frm인쇄 modally.
         If cfgFORMDIRECT = 0 Or cfgFORMDIRECT = 2 Then
-            Me.vxk.bt즉시인쇄_Click((New System.Object), (New System.EventArgs))
+            Me.frm인쇄.bt즉시인쇄_Click((New System.Object), (New System.EventArgs))
 
         Else
-            Me.vxk.ShowDialog()
+            Me.frm인쇄.ShowDialog()
         End If
 
 

@@ -12,29 +12,29 @@ Partial Public Class ILEST
 #End Region
 
     ''' <summary>
-    ''' Clones the 대용라벨_수주서 template sheet once per page into vxk.Fp and fills its header. It writes
+    ''' Clones the 대용라벨_수주서 template sheet once per page into frm인쇄.Fp and fills its header. It writes
     ''' grid rows 6 through 44, which is 39 lines per page, then adds a totals row after the last
     ''' line.
     ''' </summary>
     Private Sub F민주서식()
         With New 대용라벨_수주서
 
-            vxk.Text = "거 래 명 세 서"
-            vxk.Title = vxk.Text
-            vxk.is읽기전용모드 = True
-            vxk.is계산서 = True
-            vxk.is외곽선 = False
-            vxk.is그리드 = False
-            vxk.is공급자인쇄 = False
+            frm인쇄.Text = "거 래 명 세 서"
+            frm인쇄.Title = frm인쇄.Text
+            frm인쇄.is읽기전용모드 = True
+            frm인쇄.is계산서 = True
+            frm인쇄.is외곽선 = False
+            frm인쇄.is그리드 = False
+            frm인쇄.is공급자인쇄 = False
             ' The range {6, 44} matches the item rows the loop below fills, so changing the page
             ' layout means changing both.
-            vxk.arr자동줄연동 = New Integer() {6, 44}
-            vxk.is헤더 = False
-            vxk.is스킨 = False
-            vxk.c환경폭디폴트 = "IL_거래명세서"
-            vxk.c환경줄디폴트 = "Fps전표"
-            vxk.c환경폰트디폴트 = "Fps"
-            vxk.c도장디폴트 = "IL_거래명세서"
+            frm인쇄.arr자동줄연동 = New Integer() {6, 44}
+            frm인쇄.is헤더 = False
+            frm인쇄.is스킨 = False
+            frm인쇄.c환경폭디폴트 = "IL_거래명세서"
+            frm인쇄.c환경줄디폴트 = "Fps전표"
+            frm인쇄.c환경폰트디폴트 = "Fps"
+            frm인쇄.c도장디폴트 = "IL_거래명세서"
 
             .Fp대용S.DefaultStyle.CellType = TxtCell
             .Fp대용S.DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
@@ -76,7 +76,7 @@ Partial Public Class ILEST
 
             ' The default sheet is removed so that only the cloned pages remain and vx indexes
             ' them from 0.
-            vxk.Fp.Sheets.Remove(vxk.Fps)
+            frm인쇄.Fp.Sheets.Remove(frm인쇄.Fps)
 
             Dim jx As Integer, yx As Integer, vx As Integer
             ' jx = 5 means "start a new page before the next line", and vx = -1 means no page yet.
@@ -87,15 +87,15 @@ Partial Public Class ILEST
                 ' Rows whose 전표NO is zero or less are neither printed nor added to RSUMEX.
                 If yx > 0 Then
                     If jx = 5 Then
-                        vxk.Fp.Sheets.Add(fpUTIL.fpClone(.Fp대용S))
+                        frm인쇄.Fp.Sheets.Add(fpUTIL.fpClone(.Fp대용S))
                         vx += 1
                         ' Page label is mJunNo through STRZERO(…, 4), then the 1-based sheet
                         ' number vx + 1 through STRZERO(…, 2).
-                        vxk.Fp.Sheets(vx).Cells(3, 9).Text = STRZERO(mJunNo, 4) & "〔" & STRZERO(vx + 1, 2)
-                        vxk.Fp.Sheets(vx).Cells(3, 9).HorizontalAlignment = 1
+                        frm인쇄.Fp.Sheets(vx).Cells(3, 9).Text = STRZERO(mJunNo, 4) & "〔" & STRZERO(vx + 1, 2)
+                        frm인쇄.Fp.Sheets(vx).Cells(3, 9).HorizontalAlignment = 1
                     End If
                     jx += 1
-                    With vxk.Fp.Sheets(vx)
+                    With frm인쇄.Fp.Sheets(vx)
                         .Cells(jx, 0, jx, 11).CellType = TxtCell
                         .Cells(jx, 0, jx, 11).VerticalAlignment = CellVerticalAlignment.Center
                         .Cells(jx, 0, jx, 7).HorizontalAlignment = 1
@@ -125,7 +125,7 @@ Partial Public Class ILEST
                 End If
             Next
             If vx = -1 Then SIGN("인쇄할 자료가 없습니다!", 2, "", True, False, True) : Exit Sub
-            With vxk.Fp.Sheets(vx)
+            With frm인쇄.Fp.Sheets(vx)
                 If jx = 5 Then
                     jx = 44
                 End If
@@ -152,10 +152,10 @@ Partial Public Class ILEST
             End With
 
 
-            If vws = True Then
-                vxk.F즉시인쇄()
+            If is즉시인쇄 = True Then
+                frm인쇄.F즉시인쇄()
             Else
-                vxk.ShowDialog()
+                frm인쇄.ShowDialog()
             End If
         End With
     End Sub

@@ -178,7 +178,7 @@ Partial Public Class ILEST
     End Sub
 
     Private Sub cb복수공급자선택_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb복수공급자선택.SelectedIndexChanged
-        If vwr = False Then Exit Sub
+        If is로드완료 = False Then Exit Sub
 
         ' Stores the zero-based index as text. If the selection is cleared, "-1" is what gets
         ' saved.
@@ -186,7 +186,7 @@ Partial Public Class ILEST
     End Sub
 
     Private Sub ck고정항목총계표시_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck고정항목총계표시.CheckedChanged
-        If vwr = False Then Exit Sub
+        If is로드완료 = False Then Exit Sub
 
         ' Checking one of the two options unchecks the other. The uncheck raises this handler on
         ' the partner box, but with Checked now False it does nothing, so the two handlers never
@@ -197,7 +197,7 @@ Partial Public Class ILEST
     End Sub
 
     Private Sub ck고정항목소계표시_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck고정항목소계표시.CheckedChanged
-        If vwr = False Then Exit Sub
+        If is로드완료 = False Then Exit Sub
 
         If ck고정항목소계표시.Checked = True Then
             ck고정항목총계표시.Checked = False

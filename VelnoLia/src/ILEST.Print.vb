@@ -4,15 +4,15 @@ Imports System.Data.OleDb
 Partial Public Class ILEST
     Inherits System.Windows.Forms.Form
 
-    Private vws As Boolean
-    Private vwt As Integer
-    Private vwu As String
-    Private vwv As String
-    Private vww As String
-    Private vwx As String
-    Private vwy As String
-    Private vwz As String
-    Private vxa As String
+    Private is즉시인쇄 As Boolean
+    Private n레코드번호 As Integer
+    Private s건명 As String
+    Private s납품기한 As String
+    Private s납품장소 As String
+    Private s지급조건 As String
+    Private s일정 As String
+    Private s기타1 As String
+    Private s기타2 As String
 
     ''' <summary>
     ''' Loads the saved header for the current order into the controls; call it after the key fields
@@ -40,31 +40,31 @@ Partial Public Class ILEST
         mCmd.Parameters.AddWithValue("@GJNO", mJunNo)
         Using mRd As OleDbDataReader = mCmd.ExecuteReader
 
-        ' Only the first matching row is read. With no row, vwt keeps its earlier value, 0 on a
+        ' Only the first matching row is read. With no row, n레코드번호 keeps its earlier value, 0 on a
         ' new form, so bt인쇄 inserts.
         If mRd.Read = True Then
-            vwt = mRd.Item("번호")
-            vwu = NullToStr(mRd.Item("건명"))
-            vwv = NullToStr(mRd.Item("납품기한"))
-            vww = NullToStr(mRd.Item("납품장소"))
-            vwx = NullToStr(mRd.Item("지급조건"))
+            n레코드번호 = mRd.Item("번호")
+            s건명 = NullToStr(mRd.Item("건명"))
+            s납품기한 = NullToStr(mRd.Item("납품기한"))
+            s납품장소 = NullToStr(mRd.Item("납품장소"))
+            s지급조건 = NullToStr(mRd.Item("지급조건"))
             ' 일정 has no control on this form; the value read here is written back unchanged on
             ' update.
-            vwy = NullToStr(mRd.Item("일정"))
-            vwz = NullToStr(mRd.Item("기타1"))
-            vxa = NullToStr(mRd.Item("기타2"))
-            Me.tb건명.Text = vwu
+            s일정 = NullToStr(mRd.Item("일정"))
+            s기타1 = NullToStr(mRd.Item("기타1"))
+            s기타2 = NullToStr(mRd.Item("기타2"))
+            Me.tb건명.Text = s건명
             ' Both dates and the title are cut from fixed positions in the one 납품기한 text that bt인쇄
             ' builds.
-            Me.dt납기.Value = CTOD(SUBS(vwv, 1, 10))
-            Me.dt유효.Value = CTOD(SUBS(vwv, 14, 10))
-            Me.tb납품장소.Text = vww
+            Me.dt납기.Value = CTOD(SUBS(s납품기한, 1, 10))
+            Me.dt유효.Value = CTOD(SUBS(s납품기한, 14, 10))
+            Me.tb납품장소.Text = s납품장소
             ' Deposit and interim payment share the one 지급조건 text and are cut out by position.
-            Me.tb계약금.Text = TRG(drVAL(SUBS(vwx, 1, 10)), xxPICGUM, "<Z,ZZZ,ZZZ,ZZZ")
-            Me.tb중도금.Text = TRG(drVAL(SUBS(vwx, 14, 10)), xxPICGUM, "<Z,ZZZ,ZZZ,ZZZ")
-            Me.tb기타1.Text = vwz
-            Me.tb기타2.Text = vxa
-            Me.tb제목.Text = SUBS(vwv, 24, 11)
+            Me.tb계약금.Text = TRG(drVAL(SUBS(s지급조건, 1, 10)), xxPICGUM, "<Z,ZZZ,ZZZ,ZZZ")
+            Me.tb중도금.Text = TRG(drVAL(SUBS(s지급조건, 14, 10)), xxPICGUM, "<Z,ZZZ,ZZZ,ZZZ")
+            Me.tb기타1.Text = s기타1
+            Me.tb기타2.Text = s기타2
+            Me.tb제목.Text = SUBS(s납품기한, 24, 11)
             Me.tb주문번호.Text = NullToStr(mRd.Item("주문번호"))
         End If
         If Me.tb기타1.Text = "" Then Me.tb기타1.Text = p기타1
@@ -81,11 +81,11 @@ Partial Public Class ILEST
     End Sub
 
     ''' <summary>
-    ''' Prints without user input: vws is set and tb제목_Enter runs before the same save-and-print
+    ''' Prints without user input: is즉시인쇄 is set and tb제목_Enter runs before the same save-and-print
     ''' path as the button.
     ''' </summary>
     Public Sub PDAprint()
-        Me.vws = True
+        Me.is즉시인쇄 = True
         tb제목_Enter()
         bt인쇄_Click(New Object, New System.EventArgs)
     End Sub
@@ -95,37 +95,37 @@ Partial Public Class ILEST
         Me.is인쇄완료버튼 = True
         Me.Cursor = Cursors.WaitCursor
 
-        vwu = Me.tb건명.Text
+        s건명 = Me.tb건명.Text
 
         ' For special trade 38 with the delivery box unchecked, ten spaces stand in for the
         ' delivery date, so the validity date and title keep their positions.
         If MainUt.F특수업종(38) AndAlso Me.ck납품예정일.Checked = False Then
-            vwv = SPACE(10) & "   " & DTOC(Me.dt유효.Value) & Me.tb제목.Text
+            s납품기한 = SPACE(10) & "   " & DTOC(Me.dt유효.Value) & Me.tb제목.Text
         Else
-            vwv = DTOC(Me.dt납기.Value) & "   " & DTOC(Me.dt유효.Value) & Me.tb제목.Text
+            s납품기한 = DTOC(Me.dt납기.Value) & "   " & DTOC(Me.dt유효.Value) & Me.tb제목.Text
         End If
 
-        vww = Me.tb납품장소.Text
-        vwx = drSTR(drVAL(Me.tb계약금.Text), 10) & " / " & drSTR(drVAL(Me.tb중도금.Text), 10)
+        s납품장소 = Me.tb납품장소.Text
+        s지급조건 = drSTR(drVAL(Me.tb계약금.Text), 10) & " / " & drSTR(drVAL(Me.tb중도금.Text), 10)
         ' Notes are cut to 255 characters by drLEFT before saving.
-        vwz = drLEFT(Me.tb기타1.Text, 255)
-        vxa = drLEFT(Me.tb기타2.Text, 255)
+        s기타1 = drLEFT(Me.tb기타1.Text, 255)
+        s기타2 = drLEFT(Me.tb기타2.Text, 255)
 
         Dim mCon As New OleDbConnection(ConnStr)
         mCon.Open()
         Dim mCmd As OleDbCommand = mCon.CreateCommand
         ' A positive 번호 from F초기화 or an earlier insert means a row exists, so it is updated by 번호; otherwise a new row
         ' is inserted under the order's key fields.
-        If vwt > 0 Then
+        If n레코드번호 > 0 Then
             mCmd.CommandText = "Update BasicILS SET 건명=?,납품기한=?,납품장소=?,지급조건=?,일정=?,기타1=?,기타2=? Where 번호=?"
-            mCmd.Parameters.AddWithValue("@건명", If(vwu, ""))
-            mCmd.Parameters.AddWithValue("@납품기한", If(vwv, ""))
-            mCmd.Parameters.AddWithValue("@납품장소", If(vww, ""))
-            mCmd.Parameters.AddWithValue("@지급조건", If(vwx, ""))
-            mCmd.Parameters.AddWithValue("@일정", If(vwy, ""))
-            mCmd.Parameters.AddWithValue("@기타1", If(vwz, ""))
-            mCmd.Parameters.AddWithValue("@기타2", If(vxa, ""))
-            mCmd.Parameters.AddWithValue("@번호", vwt)
+            mCmd.Parameters.AddWithValue("@건명", If(s건명, ""))
+            mCmd.Parameters.AddWithValue("@납품기한", If(s납품기한, ""))
+            mCmd.Parameters.AddWithValue("@납품장소", If(s납품장소, ""))
+            mCmd.Parameters.AddWithValue("@지급조건", If(s지급조건, ""))
+            mCmd.Parameters.AddWithValue("@일정", If(s일정, ""))
+            mCmd.Parameters.AddWithValue("@기타1", If(s기타1, ""))
+            mCmd.Parameters.AddWithValue("@기타2", If(s기타2, ""))
+            mCmd.Parameters.AddWithValue("@번호", n레코드번호)
         Else
             mCmd.CommandText = "Insert Into BasicILS " &
               "(jDate,jNO,gJNO,CUST,건명,납품기한,납품장소,지급조건,일정,기타1,기타2) " &
@@ -134,24 +134,24 @@ Partial Public Class ILEST
             mCmd.Parameters.AddWithValue("@jNO", InWorkKind)
             mCmd.Parameters.AddWithValue("@gJNO", mJunNo)
             mCmd.Parameters.AddWithValue("@CUST", mCust)
-            mCmd.Parameters.AddWithValue("@건명", If(vwu, ""))
-            mCmd.Parameters.AddWithValue("@납품기한", If(vwv, ""))
-            mCmd.Parameters.AddWithValue("@납품장소", If(vww, ""))
-            mCmd.Parameters.AddWithValue("@지급조건", If(vwx, ""))
-            mCmd.Parameters.AddWithValue("@일정", If(vwy, ""))
-            mCmd.Parameters.AddWithValue("@기타1", If(vwz, ""))
-            mCmd.Parameters.AddWithValue("@기타2", If(vxa, ""))
+            mCmd.Parameters.AddWithValue("@건명", If(s건명, ""))
+            mCmd.Parameters.AddWithValue("@납품기한", If(s납품기한, ""))
+            mCmd.Parameters.AddWithValue("@납품장소", If(s납품장소, ""))
+            mCmd.Parameters.AddWithValue("@지급조건", If(s지급조건, ""))
+            mCmd.Parameters.AddWithValue("@일정", If(s일정, ""))
+            mCmd.Parameters.AddWithValue("@기타1", If(s기타1, ""))
+            mCmd.Parameters.AddWithValue("@기타2", If(s기타2, ""))
         End If
         Try
             mCmd.ExecuteNonQuery()
-            If vwt <= 0 Then
+            If n레코드번호 <= 0 Then
                 mCmd.Parameters.Clear()
                 mCmd.CommandText = "Select 번호 FROM BasicILS WHERE jDate=? And JNO=? AND CUST=? AND GJNO=?"
                 mCmd.Parameters.AddWithValue("@jDate", If(YEAR4(mDate), ""))
                 mCmd.Parameters.AddWithValue("@JNO", InWorkKind)
                 mCmd.Parameters.AddWithValue("@CUST", mCust)
                 mCmd.Parameters.AddWithValue("@GJNO", mJunNo)
-                vwt = CInt(mCmd.ExecuteScalar())
+                n레코드번호 = CInt(mCmd.ExecuteScalar())
             End If
         Catch ex As Exception
             ' On failure the connection is closed, the cursor restored and the message shown, and
@@ -163,15 +163,15 @@ Partial Public Class ILEST
 
 
         'BUILD 0.40 추가 20150325 ~
-        Me.vxk = New frmPRINT
-        config.al독립폼.Add(New Object() {Me.vxk, ""}) '20150330
-        Me.vxk.p이메일거래처 = mCust
+        Me.frm인쇄 = New frmPRINT
+        config.al독립폼.Add(New Object() {Me.frm인쇄, ""}) '20150330
+        Me.frm인쇄.p이메일거래처 = mCust
 
         ' The connection opened for the save stays open for these reads and is closed only after
         ' them.
-        Me.vxk.p상호 = GuraeReadFast(mCon, "상호", mCust, False, False)
-        Me.vxk.p휴대폰 = GuraeReadFast(mCon, "Hp", mCust, False, False)
-        Me.vxk.c주문번호 = STRT(mDate) & "-" & STRZERO(mJunNo, 5)
+        Me.frm인쇄.p상호 = GuraeReadFast(mCon, "상호", mCust, False, False)
+        Me.frm인쇄.p휴대폰 = GuraeReadFast(mCon, "Hp", mCust, False, False)
+        Me.frm인쇄.c주문번호 = STRT(mDate) & "-" & STRZERO(mJunNo, 5)
         mCon.Close()
 
 

@@ -11,14 +11,14 @@ Partial Public Class ILEST
     ''' </summary>
     Private vxn As String
     ''' <summary>
-    ''' vxp is the supply amount and vxq the tax. The total row always shows their sum, so 100000
+    ''' d공급가합계 is the supply amount and d세액합계 the tax. The total row always shows their sum, so 100000
     ''' and 10000 print 110000.
     ''' </summary>
-    Private vxp, vxq As Decimal
+    Private d공급가합계, d세액합계 As Decimal
     ''' <summary>
     ''' Last row of the detail area that is cleared in column 0, counting from row 10.
     ''' </summary>
-    Private vxu As Integer
+    Private n마지막품목행 As Integer
 
     ''' <summary>
     ''' Fills sheet pn of the print form in fixed rows: 0 title, 2 date, 3 customer, 4 to 6 amounts,
@@ -31,10 +31,10 @@ Partial Public Class ILEST
         Dim ndot As Int32
 
         ' Sheet names count from 1, so index 0 becomes suffix 1.
-        sh = vxk.fp.Sheets(pn)
+        sh = frm인쇄.fp.Sheets(pn)
         sh.SheetName = "견적서" & CStr(pn + 1)
 
-        sh.Cells(10, 0, vxu, 0).Text = "" '  첫번째 인쇄후 다시 인쇄시 데이타 지움
+        sh.Cells(10, 0, n마지막품목행, 0).Text = "" '  첫번째 인쇄후 다시 인쇄시 데이타 지움
         sh.DefaultStyle.CellType = util_Farpoint.TxtCell
         sh.DefaultStyle.BackColor = System.Drawing.Color.Transparent
         sh.DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
@@ -93,25 +93,25 @@ Partial Public Class ILEST
             sh.Cells(5, 0).Text = "세        액"
             sh.Cells(6, 0).Text = "금액합계(VAT포함)"
             If Me.ck합계표시.Checked Then
-                sh.Cells(4, 2).Text = TRG(vxp, xxPICGUM, "￦") & " -"
-                sh.Cells(5, 2).Text = TRG(vxq, xxPICGUM, "￦") & " -"
-                sh.Cells(6, 2).Text = TRG(vxp + vxq, xxPICGUM, "￦") & " -"
+                sh.Cells(4, 2).Text = TRG(d공급가합계, xxPICGUM, "￦") & " -"
+                sh.Cells(5, 2).Text = TRG(d세액합계, xxPICGUM, "￦") & " -"
+                sh.Cells(6, 2).Text = TRG(d공급가합계 + d세액합계, xxPICGUM, "￦") & " -"
             End If
         Else
             sh.Cells(6, 0).Text = "금    액"
             If Me.ck합계표시.Checked Then
-                sh.Cells(6, 2).Text = TRG(vxp + vxq, xxPICGUM, "￦") & " -"
+                sh.Cells(6, 2).Text = TRG(d공급가합계 + d세액합계, xxPICGUM, "￦") & " -"
             End If
         End If
 
         sh.Cells(3, 0, 7, 0).HorizontalAlignment = CellHorizontalAlignment.Left
         sh.Cells(4, 2, 6, 2).HorizontalAlignment = CellHorizontalAlignment.Right
 
-        F견적서청구서폰트(vxk.fp.Sheets(pn), 2, False)
+        F견적서청구서폰트(frm인쇄.fp.Sheets(pn), 2, False)
 
         '워드랩
         sh.Cells(3, 6, 7, 11).CellType = util_Farpoint.TxtCellWordwrap
-        sh.Cells(3, 6).CellType = Me.vxl
+        sh.Cells(3, 6).CellType = Me.ct세로글자
 
         ' The supplier heading is written only when the Declare setting is 0.
         If cfg숫자("DATA", "Declare", "") = 0 Then sh.Cells(3, 8).Text = sv공급자대체("공급자", "", "", False, 0)
@@ -130,15 +130,15 @@ Partial Public Class ILEST
         sh.Cells(10, 0, 29, 11).Border = New LineBorder(Color.Black, 1, False, False, True, True)
         ' Column 11 keeps only its bottom line, dropping the right edge on the last column.
         sh.Cells(9, 11, 29, 11).Border = New LineBorder(Color.Black, 1, False, False, False, True)
-        If vxk.spFIELD(0, 0) <> "전표" Then
-            sh.Cells(10, 0, vxu, 0).Text = ""
+        If frm인쇄.spFIELD(0, 0) <> "전표" Then
+            sh.Cells(10, 0, n마지막품목행, 0).Text = ""
         End If
 
         ' The label spans rows 30 and 31 of column 0, and the wrapped remarks sit top-left in row
         ' 31, column 1.
         sh.Cells(30, 0).RowSpan = 2
         sh.Cells(30, 0).Text = "비  고"
-        sh.Cells(30, 0).CellType = vxl
+        sh.Cells(30, 0).CellType = ct세로글자
         sh.Cells(30, 0).Border = New LineBorder(Color.Black, 1, False, False, True, False)
         sh.Cells(31, 1).CellType = util_Farpoint.TxtCellWordwrap
         sh.Cells(31, 1).Text = vxn

@@ -14,9 +14,9 @@ Partial Public Class ILEST
 
 
     ''' <summary>
-    ''' Builds a paged landscape statement in vxk from the rows of the Fps전표 grid, then prints it
+    ''' Builds a paged landscape statement in frm인쇄 from the rows of the Fps전표 grid, then prints it
     ''' at once or shows it as a preview dialog. First it loads the column layout from the stored
-    ''' 양식지 setting, or from the FreeFormUtil template if none is stored, into vxk.spFIELD. It
+    ''' 양식지 setting, or from the FreeFormUtil template if none is stored, into frm인쇄.spFIELD. It
     ''' then copies the slip rows into a separate sheet and sorts them if asked. A first pass adds
     ''' up grand totals and per-page totals into arcol; a second pass clones fp고정S for each page and
     ''' writes the header, supplier, total and item cells. Both passes page with the same row limit,
@@ -89,7 +89,7 @@ Partial Public Class ILEST
         ' One row per form column, five slots each: 0 heading from template column 1, 1 from
         ' column 4, 2 from column 5, 3 the code that the row writer matches on, and 4 the
         ' zero-based template row.
-        ReDim vxk.spFIELD(li양식열수 - 1, 4)
+        ReDim frm인쇄.spFIELD(li양식열수 - 1, 4)
 
         myFps.ColumnCount = li양식열수
 
@@ -98,24 +98,24 @@ Partial Public Class ILEST
             ' 11, after the two-character count.
             li양식행 = CInt(Val(SUBS(ls상세영역, (4 * li행수) - 1, 2)))
 
-            vxk.spFIELD(li행수 - 1, 0) = CStr(lspg0(li양식행, 1))
+            frm인쇄.spFIELD(li행수 - 1, 0) = CStr(lspg0(li양식행, 1))
             ' The first column always keeps slot 1 empty. Empty slot 1 means left alignment when
             ' rows are written, so the first column is always left-aligned.
             If li행수 = 1 Then
-                vxk.spFIELD(li행수 - 1, 1) = ""
+                frm인쇄.spFIELD(li행수 - 1, 1) = ""
             Else
-                vxk.spFIELD(li행수 - 1, 1) = CStr(lspg0(li양식행, 4))
+                frm인쇄.spFIELD(li행수 - 1, 1) = CStr(lspg0(li양식행, 4))
             End If
 
-            vxk.spFIELD(li행수 - 1, 2) = CStr(lspg0(li양식행, 5))
-            vxk.spFIELD(li행수 - 1, 3) = CStr(lspg0(li양식행, 2))
+            frm인쇄.spFIELD(li행수 - 1, 2) = CStr(lspg0(li양식행, 5))
+            frm인쇄.spFIELD(li행수 - 1, 3) = CStr(lspg0(li양식행, 2))
 
-            vxk.spFIELD(li행수 - 1, 4) = CStr(li양식행 - 1)
+            frm인쇄.spFIELD(li행수 - 1, 4) = CStr(li양식행 - 1)
 
         Next li행수
 
-        ' Loads the replacement headings that the header loop later reads from vxk.spFIELD항목변경.
-        vxk.F항목변경값불러오기(정보읽기_양식지_행열, 0)
+        ' Loads the replacement headings that the header loop later reads from frm인쇄.spFIELD항목변경.
+        frm인쇄.F항목변경값불러오기(정보읽기_양식지_행열, 0)
 
         ' Both page loops read spFIELD rows 0 to 8, so a layout with fewer than nine columns would
         ' index past the table. The method stops here, before the connection is opened.
@@ -134,39 +134,39 @@ Partial Public Class ILEST
         Dim ls세금계산서사용 As String
         ls세금계산서사용 = F세금계산서사용(conLocal)
 
-        vxk.MeText양식여백 = InWork + "양식지가로명세서"
+        frm인쇄.MeText양식여백 = InWork + "양식지가로명세서"
 
 
         ' The window title is built from the customer name, the date with its dots removed, InWork
         ' and the slip number passed through STRZERO(mJunNo, 3).
-        vxk.Text = InWork + "양식지 가로명세서 -> " + mCustName + " " + STRT(mDate, ".", "") + " " + InWork + "-" + STRZERO(mJunNo, 3)
-        vxk.Title = vxk.Text
+        frm인쇄.Text = InWork + "양식지 가로명세서 -> " + mCustName + " " + STRT(mDate, ".", "") + " " + InWork + "-" + STRZERO(mJunNo, 3)
+        frm인쇄.Title = frm인쇄.Text
 
-        vxk.is엑셀헤더표시 = False
-        vxk.is읽기전용모드 = True
+        frm인쇄.is엑셀헤더표시 = False
+        frm인쇄.is읽기전용모드 = True
 
-        vxk.is견적서 = True
-        vxk.is계산서 = True
-        vxk.is외곽선 = True
-        vxk.is그리드 = False
-        vxk.is공급자인쇄 = False
+        frm인쇄.is견적서 = True
+        frm인쇄.is계산서 = True
+        frm인쇄.is외곽선 = True
+        frm인쇄.is그리드 = False
+        frm인쇄.is공급자인쇄 = False
         ' These two numbers match the data band, rows 10 to 29, that the page borders below
         ' outline.
-        vxk.arr자동줄연동 = {10, 29}
+        frm인쇄.arr자동줄연동 = {10, 29}
 
-        vxk.is헤더 = False
-        vxk.is스킨 = False
+        frm인쇄.is헤더 = False
+        frm인쇄.is스킨 = False
 
-        ' Names of the config keys under which vxk keeps this form's default widths, line
+        ' Names of the config keys under which frm인쇄 keeps this form's default widths, line
         ' heights, fonts and stamp.
-        vxk.c환경폭디폴트 = "양식가로명세서_폭디폴트"
-        vxk.c환경줄디폴트 = "양식가로명세서_줄디폴트"
-        vxk.c환경폰트디폴트 = "양식가로명세서_폰트디폴트"
+        frm인쇄.c환경폭디폴트 = "양식가로명세서_폭디폴트"
+        frm인쇄.c환경줄디폴트 = "양식가로명세서_줄디폴트"
+        frm인쇄.c환경폰트디폴트 = "양식가로명세서_폰트디폴트"
 
-        vxk.c도장디폴트 = "양식가로명세서_도장디폴트"
+        frm인쇄.c도장디폴트 = "양식가로명세서_도장디폴트"
 
         ' The customer's t_department value is read into the fax number field of the output form.
-        vxk.c팩스번호 = CStr(DBUtil.GuraeReadFast(conLocal, "t_department", mCust, False, False))
+        frm인쇄.c팩스번호 = CStr(DBUtil.GuraeReadFast(conLocal, "t_department", mCust, False, False))
 
 
         ' Top-down text is used for the two vertical captions, at cell (3, 6) and cell (30, 0).
@@ -294,7 +294,7 @@ Partial Public Class ILEST
 
         ' Removes the form's default sheet so the first cloned page gets sheet index 0, which
         ' lines up with arcol(0).
-        vxk.fp.Sheets.Remove(vxk.fpS)
+        frm인쇄.fp.Sheets.Remove(frm인쇄.fpS)
 
         li행c = li행출력
         li총계행 = 0
@@ -313,10 +313,10 @@ Partial Public Class ILEST
 
                     ' Every page starts as a fresh clone of fp고정S, and li시트수 is both the sheet
                     ' index and the arcol index.
-                    vxk.fp.Sheets.Add(fpUTIL.fpClone(fp고정S))
+                    frm인쇄.fp.Sheets.Add(fpUTIL.fpClone(fp고정S))
 
                     li시트수 = li시트수 + 1
-                    With vxk.fp.Sheets(li시트수)
+                    With frm인쇄.fp.Sheets(li시트수)
                         .SheetName = "거래처보관" + CStr(li시트수 + 1)
                         ' Clears column 0 over the data rows of the cloned template.
                         .Cells(10, 0, li최대행수, 0).Text = "" '적요지우기
@@ -403,7 +403,7 @@ Partial Public Class ILEST
                         .Cells(3, 0, 7, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
                         .Cells(4, 2, 6, 2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 
-                        MainUt.F견적서청구서폰트(vxk.fp.Sheets(li시트수), 2, False)
+                        MainUt.F견적서청구서폰트(frm인쇄.fp.Sheets(li시트수), 2, False)
 
                         .Cells(3, 6, 7, 11).CellType = util_Farpoint.TxtCellWordwrap
                         .Cells(3, 6).CellType = TextCellTypeVertical
@@ -456,13 +456,13 @@ Partial Public Class ILEST
                         ' 9, 10 and 11. The row writer uses the same mapping.
                         For li행 = 0 To 8
 
-                            .Cells(9, li열).Text = vxk.spFIELD(li행, 0)
+                            .Cells(9, li열).Text = frm인쇄.spFIELD(li행, 0)
                             .Cells(9, li열).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
                             ' A non-empty replacement heading overrides the template heading for
                             ' that field.
-                            If vxk.spFIELD항목변경.Length > 0 Then
-                                If vxk.spFIELD항목변경(li행) <> "" Then .Cells(9, li열).Text = vxk.spFIELD항목변경(li행)
+                            If frm인쇄.spFIELD항목변경.Length > 0 Then
+                                If frm인쇄.spFIELD항목변경(li행) <> "" Then .Cells(9, li열).Text = frm인쇄.spFIELD항목변경(li행)
                             End If
 
 
@@ -471,7 +471,7 @@ Partial Public Class ILEST
                             If ck고정항목총계표시.Checked = True Or ck고정항목소계표시.Checked = True Then
 
 
-                                Select Case vxk.spFIELD(li행, 0)
+                                Select Case frm인쇄.spFIELD(li행, 0)
                                     Case "세세목합"
                                         If ck고정항목총계표시.Checked = True Then
                                             .Cells(29, li열).Text = TRA(ldt계, config.xxPICEA).Trim
@@ -541,7 +541,7 @@ Partial Public Class ILEST
 
                         ' Column 0 is emptied again unless the first field is 소비자품목명, so any text
                         ' the template or header steps left there is removed.
-                        If vxk.spFIELD(0, 0) <> "소비자품목명" Then
+                        If frm인쇄.spFIELD(0, 0) <> "소비자품목명" Then
                             .Cells(10, 0, li최대행수, 0).Text = "" '적요지우기
                         End If
 
@@ -558,7 +558,7 @@ Partial Public Class ILEST
                 li행c = li행c + 1
 
                 '------------------------------------------------------------------------------------------
-                With vxk.fp.Sheets(li시트수)
+                With frm인쇄.fp.Sheets(li시트수)
                     '------------------------------------------------------------------------------------------
 
                     li항목수 = CInt(shtTemp.Cells(li행수, f전표.pos("항목수", True, True)).Value)
@@ -607,7 +607,7 @@ Partial Public Class ILEST
 
                         ' An empty slot 1 makes the cell left-aligned; any other value makes it
                         ' right-aligned.
-                        If vxk.spFIELD(li행, 1) = "" Then
+                        If frm인쇄.spFIELD(li행, 1) = "" Then
                             .Cells(li행c, li열).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
                         Else
                             .Cells(li행c, li열).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
@@ -615,7 +615,7 @@ Partial Public Class ILEST
 
                         ' The code from template column 2 picks what goes into the cell. A code
                         ' matching no case leaves the cell blank.
-                        ls코드 = vxk.spFIELD(li행, 3)
+                        ls코드 = frm인쇄.spFIELD(li행, 3)
                         Select Case ls코드
                             Case "년도"
                                 .Cells(li행c, li열).Text = YEAR4(mDate)
@@ -804,7 +804,7 @@ Partial Public Class ILEST
         ' a default hint if that setting has at most one character.
         If li행c > li행출력 And li행c < li최대행수 Then
             li행c = li행c + 1
-            With vxk.fp.Sheets(li시트수)
+            With frm인쇄.fp.Sheets(li시트수)
                 If config.cfgFORROW_EMP.Trim.Length <= 1 Then
                     .Cells(li행c, 1).Text = "이곳에는 서식의 영업사원 대체옵션으로 카드전표등을 출력하세요."
                 Else
@@ -815,29 +815,29 @@ Partial Public Class ILEST
         End If
 
         ' Zero sheets means no row had 코드5 > 0, so a message is shown instead of the form.
-        If vxk.fp.Sheets.Count > 0 Then
+        If frm인쇄.fp.Sheets.Count > 0 Then
 
             ' Sheet 0's date text, which already ends with page number 1, is appended with
             ' "n/total" on every sheet. With 3 sheets, the last one ends with "3/3".
-            Dim ls거래처명어드 As String = vxk.fp.Sheets(0).Cells(2, 0).Text
-            For li행수 = 0 To vxk.fp.Sheets.Count - 1
-                With vxk.fp.Sheets(li행수)
+            Dim ls거래처명어드 As String = frm인쇄.fp.Sheets(0).Cells(2, 0).Text
+            For li행수 = 0 To frm인쇄.fp.Sheets.Count - 1
+                With frm인쇄.fp.Sheets(li행수)
 
                     If cb일자표시.SelectedIndex + 1 = 1 Then
-                        .Cells(2, 0).Text = ls거래처명어드 + PSTR(CDec((li행수 + 1))) + "/" + PSTR(CDec((vxk.fp.Sheets.Count)))
+                        .Cells(2, 0).Text = ls거래처명어드 + PSTR(CDec((li행수 + 1))) + "/" + PSTR(CDec((frm인쇄.fp.Sheets.Count)))
 
                     End If
 
                 End With
             Next
 
-            vxk.is음수적색표시 = False
+            frm인쇄.is음수적색표시 = False
 
-            ' vws chooses between printing straight away and showing the modal preview.
-            If vws = True Then
-                vxk.F즉시인쇄()
+            ' is즉시인쇄 chooses between printing straight away and showing the modal preview.
+            If is즉시인쇄 = True Then
+                frm인쇄.F즉시인쇄()
             Else
-                vxk.ShowDialog()
+                frm인쇄.ShowDialog()
             End If
 
         Else

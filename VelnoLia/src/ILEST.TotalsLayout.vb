@@ -17,12 +17,12 @@ Partial Public Class ILEST
         ' The whole method runs only when this check returns true. Otherwise it returns without
         ' touching the preview or the connection.
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(9680) Then
-            ' These accumulators are reset on every call. vxo, vxp and vxq later take the
+            ' These accumulators are reset on every call. d수량합계, d공급가합계 and d세액합계 later take the
             ' slip-wide quantity, value and sum totals. vxr, vxs and vxt take converted values for
             ' the special-industry case.
-            vxo = 0
-            vxp = 0
-            vxq = 0
+            d수량합계 = 0
+            d공급가합계 = 0
+            d세액합계 = 0
             vxr = 0
             vxs = 0
             vxt = 0
@@ -64,24 +64,24 @@ Partial Public Class ILEST
             ' Each spFIELD row describes one print column. Slot 0 is the label and slot 1 the
             ' alignment marker, which is blank for the first column so that it is always
             ' left-aligned. Slot 3 is the kind key, and slot 4 is the catalogue code minus one.
-            ReDim vxk.spFIELD(NN - 1, 4)
+            ReDim frm인쇄.spFIELD(NN - 1, 4)
             myFps.ColumnCount = NN
             For i As Integer = 1 To NN
                 nr1 = Val(util.SUBS(MC, 4 * i - 1, 2))
-                vxk.spFIELD(i - 1, 0) = ARR(nr1, 1)
+                frm인쇄.spFIELD(i - 1, 0) = ARR(nr1, 1)
                 If i = 1 Then
-                    vxk.spFIELD(i - 1, 1) = ""
+                    frm인쇄.spFIELD(i - 1, 1) = ""
                 Else
-                    vxk.spFIELD(i - 1, 1) = ARR(nr1, 4)
+                    frm인쇄.spFIELD(i - 1, 1) = ARR(nr1, 4)
                 End If
-                vxk.spFIELD(i - 1, 2) = ARR(nr1, 5)
-                vxk.spFIELD(i - 1, 3) = (ARR(nr1, 2))
-                vxk.spFIELD(i - 1, 4) = nr1 - 1
+                frm인쇄.spFIELD(i - 1, 2) = ARR(nr1, 5)
+                frm인쇄.spFIELD(i - 1, 3) = (ARR(nr1, 2))
+                frm인쇄.spFIELD(i - 1, 4) = nr1 - 1
             Next i
 
             ' Loads the user's renamed headers into spFIELD항목변경. The header loop uses them in
             ' place of the catalogue labels when they are non-empty.
-            vxk.F항목변경값불러오기(pr_선두, 0)
+            frm인쇄.F항목변경값불러오기(pr_선두, 0)
 
             ' Both fill loops read field rows 0 through 8 by fixed index. A layout with fewer than
             ' nine columns is therefore rejected here, before the connection is opened.
@@ -100,31 +100,31 @@ Partial Public Class ILEST
             ' sheet.
             vxn = vys(ccc)
 
-            vxk.MeText양식여백 = InWork & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818150)
+            frm인쇄.MeText양식여백 = InWork & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818150)
             ' The window title is composed from the work label, customer name, formatted slip date
             ' and the slip number zero-padded to three digits. For example, number 7 becomes 007.
-            vxk.Text = InWork & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818162) & mCustName & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818176) & util.STRT(mDate, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818182), "") & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818188) & util.STRZERO(mJunNo, 3)
-            vxk.Title = vxk.Text
-            vxk.is엑셀헤더표시 = False '엑셀일때 헤더표시유무
-            vxk.is읽기전용모드 = True                                               '읽기전용모드
-            vxk.is견적서 = True
-            vxk.is계산서 = True
-            vxk.is외곽선 = True
-            vxk.is갑지을지 = True
-            vxk.is그리드 = False
-            vxk.is공급자인쇄 = False
+            frm인쇄.Text = InWork & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818162) & mCustName & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818176) & util.STRT(mDate, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818182), "") & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818188) & util.STRZERO(mJunNo, 3)
+            frm인쇄.Title = frm인쇄.Text
+            frm인쇄.is엑셀헤더표시 = False '엑셀일때 헤더표시유무
+            frm인쇄.is읽기전용모드 = True                                               '읽기전용모드
+            frm인쇄.is견적서 = True
+            frm인쇄.is계산서 = True
+            frm인쇄.is외곽선 = True
+            frm인쇄.is갑지을지 = True
+            frm인쇄.is그리드 = False
+            frm인쇄.is공급자인쇄 = False
             ' The front sheet and the following sheets get separate pairs. Item rows start at row
             ' 10 on the front sheet and at row 2 on later sheets.
-            vxk.arr자동줄연동 = New Integer() {10, 29}
-            vxk.arr자동줄연동_을지 = New Integer() {0, 29}
+            frm인쇄.arr자동줄연동 = New Integer() {10, 29}
+            frm인쇄.arr자동줄연동_을지 = New Integer() {0, 29}
 
-            vxk.is헤더 = False
-            vxk.is스킨 = False
-            vxk.c환경폭디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818194)
-            vxk.c환경줄디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818270)
-            vxk.c환경폰트디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818574)
-            vxk.c도장디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818680)
-            vxk.c팩스번호 = DBUtil.GuraeReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818700), mCust, False, False)
+            frm인쇄.is헤더 = False
+            frm인쇄.is스킨 = False
+            frm인쇄.c환경폭디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818194)
+            frm인쇄.c환경줄디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818270)
+            frm인쇄.c환경폰트디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818574)
+            frm인쇄.c도장디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818680)
+            frm인쇄.c팩스번호 = DBUtil.GuraeReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818700), mCust, False, False)
             '정렬
             Dim fpsoh As New FarPoint.Win.Spread.FpSpread
             Dim poh As New FarPoint.Win.Spread.SheetView : fpsoh.Sheets.Add(poh)
@@ -145,9 +145,9 @@ Partial Public Class ILEST
 
             '총행수
             If ck고정항목총계표시.Checked = True Or ck고정항목소계표시.Checked = True Then
-                vxu = 28
+                n마지막품목행 = 28
             Else
-                vxu = 29
+                n마지막품목행 = 29
             End If
 
             ' A configured item-row count above 19 is capped at 19, and zero or less keeps the
@@ -156,11 +156,11 @@ Partial Public Class ILEST
             vxv = Convert.ToInt32(util.cfg숫자(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818742), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818766), ""))
             If vxv > 19 Then vxv = 19
             If vxv > 0 Then
-                vxu = vxu + vxv - 19
+                n마지막품목행 = n마지막품목행 + vxv - 19
             End If
-            ' vxw receives one {quantity, value, sum} entry per page, in page order. That lets the
-            ' header code pick the current page's subtotal as vxw(ct).
-            vxw = New System.Collections.ArrayList
+            ' al페이지소계 receives one {quantity, value, sum} entry per page, in page order. That lets the
+            ' header code pick the current page's subtotal as al페이지소계(ct).
+            al페이지소계 = New System.Collections.ArrayList
 
 
             ' kJ is the header row of the front sheet and nB the header row of every later sheet.
@@ -203,7 +203,7 @@ Partial Public Class ILEST
                 Select Case rsm
                     Case 5, 6, 11, 12  '합계에 누락
                     Case Else
-                        vxo = vxo + curEA : vxp = vxp + curVAL : vxq = vxq + curSUM
+                        d수량합계 = d수량합계 + curEA : d공급가합계 = d공급가합계 + curVAL : d세액합계 = d세액합계 + curSUM
                 End Select
 
                 If cBL > 0 Then
@@ -214,9 +214,9 @@ Partial Public Class ILEST
                     ' This paging rule matches the second pass exactly. With a last item row of
                     ' 28, the front sheet takes rows 10–28, which is 19 items. Each later sheet
                     ' takes rows 2–28, which is 27 items.
-                    If cJ = vxu Then
+                    If cJ = n마지막품목행 Then
                         cJ = nB
-                        vxw.Add({bt, bx, by})
+                        al페이지소계.Add({bt, bx, by})
                         bt = 0 : bx = 0 : by = 0
                     End If
                 End If
@@ -224,12 +224,12 @@ Partial Public Class ILEST
 
             ' The last, possibly partial page subtotal is added here. If the items exactly fill
             ' the last page, this entry is zero and no sheet is created for it.
-            vxw.Add({bt, bx, by})
+            al페이지소계.Add({bt, bx, by})
 
             ' The preview's existing sheet is removed first. The sheet count then equals the
             ' number of pages built below, and that count is used for page numbering and for the
             ' empty check.
-            vxk.fp.Sheets.Remove(vxk.fpS)
+            frm인쇄.fp.Sheets.Remove(frm인쇄.fpS)
             ' The second pass restarts the row counter from the front header. cJG counts item rows
             ' across all sheets. ct is the index of the current sheet, and -1 means no sheet yet.
             cJ = kJ : cJG = 0
@@ -249,24 +249,24 @@ Partial Public Class ILEST
                         If ct = -1 Then
                             ' The front sheet comes from its own template. vyc is then called with
                             ' index 0 for it.
-                            vxk.fp.Sheets.Add(fpUTIL.fpClone(fp고정S))
+                            frm인쇄.fp.Sheets.Add(fpUTIL.fpClone(fp고정S))
                             ct = ct + 1
                             vyc(ct)
                         Else
                             ' Later sheets come from a second template. Each is named with its
                             ' one-based page number, and column 0 is cleared from row 1 to the
                             ' last item row.
-                            vxk.fp.Sheets.Add(fpUTIL.fpClone(fp고정을S))
+                            frm인쇄.fp.Sheets.Add(fpUTIL.fpClone(fp고정을S))
 
                             ct = ct + 1
-                            With vxk.fp.Sheets(ct)
+                            With frm인쇄.fp.Sheets(ct)
                                 .SheetName = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818910) & ct + 1
-                                .Cells(1, 0, vxu, 0).Text = ""
+                                .Cells(1, 0, n마지막품목행, 0).Text = ""
                                 .DefaultStyle.CellType = util_Farpoint.TxtCell
                                 .DefaultStyle.BackColor = Color.Transparent
                                 .DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
                                 .DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
-                                MainUt.F견적서청구서폰트(vxk.fp.Sheets(ct), 2, True)
+                                MainUt.F견적서청구서폰트(frm인쇄.fp.Sheets(ct), 2, True)
                                 ' Using LineBorder's left/top/right/bottom flags, row 0 gets a
                                 ' 2-pixel bottom line. Rows 1–29 in columns 0–11 get thin right
                                 ' and bottom lines, and column 11 is reset to a bottom line only.
@@ -279,10 +279,10 @@ Partial Public Class ILEST
                         End If
                         ' Every sheet gets the same footer: a label spanning rows 30–31 in column
                         ' 0, and the shared remark text in row 31, wrapped and aligned top-left.
-                        With vxk.fp.Sheets(ct)
+                        With frm인쇄.fp.Sheets(ct)
                             .Cells(30, 0).RowSpan = 2
                             .Cells(30, 0).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818924)
-                            .Cells(30, 0).CellType = vxl
+                            .Cells(30, 0).CellType = ct세로글자
                             .Cells(30, 0).Border = New LineBorder(Color.Black, 1, False, False, True, False)
 
                             .Cells(31, 1).CellType = util_Farpoint.TxtCellWordwrap
@@ -298,36 +298,36 @@ Partial Public Class ILEST
                             ' later-sheet header everywhere else.
                             ZE = kJ : If ct > 0 Then ZE = nB
                             '고정항목 만들기(전면)
-                            vxm = 0
+                            n출력열 = 0
                             ' Fields 0–8 map to sheet columns 0, 1, 3, 5, 7, 8, 9, 10 and 11. This
                             ' works because the column index skips one extra place after fields 1,
                             ' 2 and 3, which ends the layout on column 11, the last bordered
                             ' column.
                             For zz As Integer = 0 To 8
-                                .Cells(ZE, vxm).Text = vxk.spFIELD(zz, 0)
-                                .Cells(ZE, vxm).HorizontalAlignment = CellHorizontalAlignment.Center
+                                .Cells(ZE, n출력열).Text = frm인쇄.spFIELD(zz, 0)
+                                .Cells(ZE, n출력열).HorizontalAlignment = CellHorizontalAlignment.Center
                                 '고정변경
-                                If vxk.spFIELD항목변경.Length > 0 Then
-                                    If vxk.spFIELD항목변경(zz) <> "" Then
-                                        .Cells(ZE, vxm).Text = vxk.spFIELD항목변경(zz)
+                                If frm인쇄.spFIELD항목변경.Length > 0 Then
+                                    If frm인쇄.spFIELD항목변경(zz) <> "" Then
+                                        .Cells(ZE, n출력열).Text = frm인쇄.spFIELD항목변경(zz)
                                     End If
                                 End If
 
                                 If ck고정항목총계표시.Checked = True Or ck고정항목소계표시.Checked = True Then
 
-                                    Dim ARR1 As String = vxk.spFIELD(zz, 0)
+                                    Dim ARR1 As String = frm인쇄.spFIELD(zz, 0)
                                     Select Case ARR1
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818940)
                                             ' The grand-total option wins. With only the subtotal
-                                            ' option on, the current page's entry in vxw is
+                                            ' option on, the current page's entry in al페이지소계 is
                                             ' printed instead, so each sheet shows its own
                                             ' subtotal.
                                             If ck고정항목총계표시.Checked = True Then
-                                                .Cells(29, vxm).Text = util.TRA(vxo, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818948), -1, -1).Trim
+                                                .Cells(29, n출력열).Text = util.TRA(d수량합계, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818948), -1, -1).Trim
                                             Else
-                                                .Cells(29, vxm).Text = util.TRA(vxw(ct)(0), config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818954), -1, -1).Trim
+                                                .Cells(29, n출력열).Text = util.TRA(al페이지소계(ct)(0), config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818954), -1, -1).Trim
                                             End If
-                                            .Cells(29, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                            .Cells(29, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818960)
                                             ' Value and sum totals are printed only when prices
                                             ' and amounts are shown. Otherwise the totals cell
@@ -335,20 +335,20 @@ Partial Public Class ILEST
                                             ' with the blank item cells.
                                             If ck단가금액.Checked Then
                                                 If ck고정항목총계표시.Checked = True Then
-                                                    .Cells(29, vxm).Text = util.TRG(vxp, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818968)).Trim
+                                                    .Cells(29, n출력열).Text = util.TRG(d공급가합계, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818968)).Trim
                                                 Else
-                                                    .Cells(29, vxm).Text = util.TRG(vxw(ct)(1), config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818974)).Trim
+                                                    .Cells(29, n출력열).Text = util.TRG(al페이지소계(ct)(1), config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818974)).Trim
                                                 End If
-                                                .Cells(29, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                                .Cells(29, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                                             End If
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818980)
                                             If ck단가금액.Checked Then
                                                 If ck고정항목총계표시.Checked = True Then
-                                                    .Cells(29, vxm).Text = util.TRG(vxq, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818990)).Trim
+                                                    .Cells(29, n출력열).Text = util.TRG(d세액합계, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818990)).Trim
                                                 Else
-                                                    .Cells(29, vxm).Text = util.TRG(vxw(ct)(2), config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818996)).Trim
+                                                    .Cells(29, n출력열).Text = util.TRG(al페이지소계(ct)(2), config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818996)).Trim
                                                 End If
-                                                .Cells(29, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                                .Cells(29, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                                             End If
                                         ' The combined column adds value and sum. For example,
                                         ' 10,000 plus 1,000 prints as 11,000, either slip-wide or
@@ -356,28 +356,28 @@ Partial Public Class ILEST
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819002)
                                             If ck단가금액.Checked Then
                                                 If ck고정항목총계표시.Checked = True Then
-                                                    .Cells(29, vxm).Text = util.TRG(vxp + vxq, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819014)).Trim
+                                                    .Cells(29, n출력열).Text = util.TRG(d공급가합계 + d세액합계, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819014)).Trim
                                                 Else
-                                                    .Cells(29, vxm).Text = util.TRG(vxw(ct)(1) + vxw(ct)(2), config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819020)).Trim
+                                                    .Cells(29, n출력열).Text = util.TRG(al페이지소계(ct)(1) + al페이지소계(ct)(2), config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819020)).Trim
                                                 End If
-                                                .Cells(29, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                                .Cells(29, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                                             End If
                                         ' These three converted totals are always slip-wide, even
                                         ' when the subtotal option is chosen.
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819026)
-                                            .Cells(29, vxm).Text = util.TRA(vxr, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819042), -1, -1).Trim
-                                            .Cells(29, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                            .Cells(29, n출력열).Text = util.TRA(vxr, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819042), -1, -1).Trim
+                                            .Cells(29, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819048)
-                                            .Cells(29, vxm).Text = util.TRA(vxs, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819066), -1, -1).Trim
-                                            .Cells(29, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                            .Cells(29, n출력열).Text = util.TRA(vxs, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819066), -1, -1).Trim
+                                            .Cells(29, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819072)
-                                            .Cells(29, vxm).Text = util.TRA(vxt, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819088), -1, -1).Trim
-                                            .Cells(29, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                            .Cells(29, n출력열).Text = util.TRA(vxt, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819088), -1, -1).Trim
+                                            .Cells(29, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                                     End Select
 
                                 End If
-                                vxm = vxm + 1
-                                If zz = 1 Or zz = 2 Or zz = 3 Then vxm = vxm + 1
+                                n출력열 = n출력열 + 1
+                                If zz = 1 Or zz = 2 Or zz = 3 Then n출력열 = n출력열 + 1
                             Next
 
                         End With
@@ -386,7 +386,7 @@ Partial Public Class ILEST
                     ' one row below the header: row 10 on the front sheet and row 2 on later
                     ' sheets.
                     cJ = cJ + 1
-                    With vxk.fp.Sheets(ct)
+                    With frm인쇄.fp.Sheets(ct)
 
                         rsm = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819094), True, True)).Value
                         TP = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819106), True, True)).Value
@@ -419,54 +419,54 @@ Partial Public Class ILEST
                         .Cells(cJ, 0, cJ, 0).VerticalAlignment = CellVerticalAlignment.Center
                         cJG = cJG + 1
 
-                        vxm = 0
+                        n출력열 = 0
                         For zz As Integer = 0 To 8
 
                             ' A blank alignment marker means left alignment and anything else
                             ' means right. The first column always has a blank marker, so it is
                             ' always left-aligned.
-                            If vxk.spFIELD(zz, 1) = "" Then
-                                .Cells(cJ, vxm).HorizontalAlignment = CellHorizontalAlignment.Left
+                            If frm인쇄.spFIELD(zz, 1) = "" Then
+                                .Cells(cJ, n출력열).HorizontalAlignment = CellHorizontalAlignment.Left
                             Else
-                                .Cells(cJ, vxm).HorizontalAlignment = CellHorizontalAlignment.Right
+                                .Cells(cJ, n출력열).HorizontalAlignment = CellHorizontalAlignment.Right
                             End If
 
                             ' cKT was just read from the row, but here it is replaced by the
                             ' column's kind key. From this point it selects how the cell is
                             ' filled.
-                            cKT = vxk.spFIELD(zz, 3)
+                            cKT = frm인쇄.spFIELD(zz, 3)
                             Select Case cKT
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819328)
-                                    .Cells(cJ, vxm).Text = util.YEAR4(mDate)
+                                    .Cells(cJ, n출력열).Text = util.YEAR4(mDate)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819336)
-                                    .Cells(cJ, vxm).Text = util.STRT(mDate, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819346), "")
+                                    .Cells(cJ, n출력열).Text = util.STRT(mDate, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819346), "")
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819352)
-                                    .Cells(cJ, vxm).Text = cBL
+                                    .Cells(cJ, n출력열).Text = cBL
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819364)
-                                    .Cells(cJ, vxm).Text = ItemUT.F대분류명(ccc, rSB, 0)
+                                    .Cells(cJ, n출력열).Text = ItemUT.F대분류명(ccc, rSB, 0)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819374)
-                                    .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819382), True, True)).Text
+                                    .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819382), True, True)).Text
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819390), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819398)
                                     ' When the work setting is 38, only the text from its tenth
                                     ' character onward is printed.
                                     If config.cfgFWORK = 38 Then
-                                        .Cells(cJ, vxm).Text = util.SUBS(fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819408), True, True)).Text, 10, 10000000)
+                                        .Cells(cJ, n출력열).Text = util.SUBS(fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819408), True, True)).Text, 10, 10000000)
                                     Else
-                                        .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819416), True, True)).Text
+                                        .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819416), True, True)).Text
                                     End If
                                 ' This kind always leaves the cell blank.
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819424)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819432), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819440)
-                                    .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819450), True, True)).Text
+                                    .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819450), True, True)).Text
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819458), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819468)
-                                    .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819476), True, True)).Text
+                                    .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819476), True, True)).Text
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819486)
-                                    .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819494), True, True)).Text
+                                    .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819494), True, True)).Text
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819502), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819510)
-                                    .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819518), True, True)).Text
+                                    .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819518), True, True)).Text
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819526)
                                     If ck단가금액.Checked Then
-                                        .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819534), True, True)).Text
+                                        .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819534), True, True)).Text
                                     End If
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819542)
                                     ' The price is printed only for a nonzero value with prices
@@ -475,60 +475,60 @@ Partial Public Class ILEST
                                     ' unchanged.
                                     If cBL > 0 AndAlso ck단가금액.Checked AndAlso rVAL <> 0 Then
                                         If ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819562), cBL, False, False) = 0 Then
-                                            .Cells(cJ, vxm).Text = util.TRA(rVAL / 1.1, config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819572), -1, -1)
+                                            .Cells(cJ, n출력열).Text = util.TRA(rVAL / 1.1, config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819572), -1, -1)
                                         Else
-                                            .Cells(cJ, vxm).Text = util.TRA(rVAL, config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819578), -1, -1)
+                                            .Cells(cJ, n출력열).Text = util.TRA(rVAL, config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819578), -1, -1)
                                         End If
                                     End If
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819584)
                                     If ck단가금액.Checked Then
-                                        .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819592), True, True)).Text
+                                        .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819592), True, True)).Text
                                     End If
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819600)
                                     If ck단가금액.Checked Then
-                                        .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819610), True, True)).Text
+                                        .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819610), True, True)).Text
                                     End If
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819620)
                                     If ck단가금액.Checked Then
                                         ' The amount printed is the row's sum plus the cSP column.
                                         ' For example, 5,000 plus 500 gives 5,500.
-                                        .Cells(cJ, vxm).Text = util.TRG(SUM + cSP, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819632)).Trim
+                                        .Cells(cJ, n출력열).Text = util.TRG(SUM + cSP, config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819632)).Trim
                                     End If
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819638)
-                                    .Cells(cJ, vxm).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819652), cBL, False, False)
+                                    .Cells(cJ, n출력열).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819652), cBL, False, False)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819664)
-                                    .Cells(cJ, vxm).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819678), cBL, False, False)
+                                    .Cells(cJ, n출력열).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819678), cBL, False, False)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819692)
-                                    .Cells(cJ, vxm).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819700), cBL, False, False)
+                                    .Cells(cJ, n출력열).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819700), cBL, False, False)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819714)
-                                    .Cells(cJ, vxm).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819726), cBL, False, False)
+                                    .Cells(cJ, n출력열).Text = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819726), cBL, False, False)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819740)
-                                    .Cells(cJ, vxm).HorizontalAlignment = CellHorizontalAlignment.Center
+                                    .Cells(cJ, n출력열).HorizontalAlignment = CellHorizontalAlignment.Center
                                     ' The sequence number comes from cJG. It keeps counting across
                                     ' sheets, so the first item of the second sheet continues from
                                     ' the last item of the first.
-                                    .Cells(cJ, vxm).Text = cJG
+                                    .Cells(cJ, n출력열).Text = cJG
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819750)
-                                    .Cells(cJ, vxm).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819762), True, True)).Text
+                                    .Cells(cJ, n출력열).Text = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819762), True, True)).Text
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819770)
-                                    .Cells(cJ, vxm).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819780)
+                                    .Cells(cJ, n출력열).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819780)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819792)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819804), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819816), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819804), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819816), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819822)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819834), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819846), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819834), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819846), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819852)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819864), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819876), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819864), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819876), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819882)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819892), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819906), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819892), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819906), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819912), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819922)
                                     ' Both kinds read the same two row columns. F자유규격 returns a
                                     ' pair, and the kind key picks its first or second element.
                                     dhn = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819932), True, True)).Text
                                     dhk = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819940), True, True)).Text
                                     If cKT = enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819948) Then
-                                        .Cells(cJ, vxm).Text = MainUt.F자유규격(dhn, dhk)(0)
+                                        .Cells(cJ, n출력열).Text = MainUt.F자유규격(dhn, dhk)(0)
                                     Else
-                                        .Cells(cJ, vxm).Text = MainUt.F자유규격(dhn, dhk)(1)
+                                        .Cells(cJ, n출력열).Text = MainUt.F자유규격(dhn, dhk)(1)
                                     End If
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819958), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819970), enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819984)
                                     ' The item's unit figure is read once. Two kinds convert the
@@ -537,56 +537,56 @@ Partial Public Class ILEST
                                     CDANGA = ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1819996), cBL, False, False)
                                     Select Case cKT
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820006)
-                                            .Cells(cJ, vxm).Text = MainUt.Ea2Box(CDANGA, EA, True, 0, 0, False)
+                                            .Cells(cJ, n출력열).Text = MainUt.Ea2Box(CDANGA, EA, True, 0, 0, False)
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820018)
-                                            .Cells(cJ, vxm).Text = MainUt.Ea2Box(CDANGA, EA, True, 0, 0, True)
+                                            .Cells(cJ, n출력열).Text = MainUt.Ea2Box(CDANGA, EA, True, 0, 0, True)
                                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820032)
-                                            .Cells(cJ, vxm).Text = util.TRA(CDANGA, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820044), -1, -1)
+                                            .Cells(cJ, n출력열).Text = util.TRA(CDANGA, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820044), -1, -1)
                                     End Select
 
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820050)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820062), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820074), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820062), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820074), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820080)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820092), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820104), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820092), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820104), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820110)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820122), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820134), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820122), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820134), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820140)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820152), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820164), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820152), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820164), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820170)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820182), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820194), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820182), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820194), -1, -1)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820200)
-                                    .Cells(cJ, vxm).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820212), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820224), -1, -1)
+                                    .Cells(cJ, n출력열).Text = util.TRA(ItemUT.ItemReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820212), cBL, False, False), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820224), -1, -1)
                                 ' This case key comes from configuration rather than a fixed
                                 ' string. A zero code prints blank instead of running a lookup.
                                 Case config.SaName(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820230))
                                     If ZG = 0 Then
-                                        .Cells(cJ, vxm).Text = ""
+                                        .Cells(cJ, n출력열).Text = ""
                                     Else
-                                        .Cells(cJ, vxm).Text = DBUtil.SaReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820238), ZG, True)
+                                        .Cells(cJ, n출력열).Text = DBUtil.SaReadFast(ccc, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820238), ZG, True)
                                     End If
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820250)
                                     SbS = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820268), True, True)).Text
                                     ' Only the first piece of the split text is printed.
-                                    .Cells(cJ, vxm).Text = util.drSPLIT(SbS, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820276), 2, 1000)(0)
+                                    .Cells(cJ, n출력열).Text = util.drSPLIT(SbS, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820276), 2, 1000)(0)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820282)
                                     cQ = fpsoh.Sheets(0).Cells(R, f전표.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820300), True, True)).Text
-                                    .Cells(cJ, vxm).Text = ILUTIL.F적요공백_뒤(cQ)
+                                    .Cells(cJ, n출력열).Text = ILUTIL.F적요공백_뒤(cQ)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820308)
-                                    .Cells(cJ, vxm).Text = vxc
+                                    .Cells(cJ, n출력열).Text = vxc
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820324)
-                                    .Cells(cJ, vxm).Text = vxd
+                                    .Cells(cJ, n출력열).Text = vxd
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820342)
-                                    .Cells(cJ, vxm).Text = vxe
+                                    .Cells(cJ, n출력열).Text = vxe
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820358)
-                                    .Cells(cJ, vxm).Text = vxf
+                                    .Cells(cJ, n출력열).Text = vxf
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820374)
-                                    .Cells(cJ, vxm).Text = vxb
+                                    .Cells(cJ, n출력열).Text = vxb
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820390)
-                                    .Cells(cJ, vxm).Text = vxg
+                                    .Cells(cJ, n출력열).Text = vxg
                             End Select
 
-                            vxm = vxm + 1
-                            If zz = 1 Or zz = 2 Or zz = 3 Then vxm = vxm + 1
+                            n출력열 = n출력열 + 1
+                            If zz = 1 Or zz = 2 Or zz = 3 Then n출력열 = n출력열 + 1
                         Next
 
                         ' This extra sum counts only the rows printed as items, because the row
@@ -597,7 +597,7 @@ Partial Public Class ILEST
                     ' Reaching the last item row only resets the counter. The next item then
                     ' creates the new sheet, so no empty trailing sheet is made when the items end
                     ' exactly on a page boundary.
-                    If cJ = vxu Then cJ = nB
+                    If cJ = n마지막품목행 Then cJ = nB
                 End If
             Next
             Finally
@@ -605,16 +605,16 @@ Partial Public Class ILEST
             End Try
             ' With no item rows there are no sheets. The method warns and stops, after the
             ' connection has already been closed.
-            If vxk.fp.Sheets.Count = 0 Then
+            If frm인쇄.fp.Sheets.Count = 0 Then
                 Call util.SIGN(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820414), 2, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820436), True, False, True)
                 Exit Sub
             End If
             ' A closing marker row is added after the last item when space remains. It is skipped
             ' when the last page is full, because the counter was reset to 1. It is also skipped
             ' when a later sheet holds a single item, which leaves the counter at 2.
-            If cJ > 2 And cJ < vxu Then
+            If cJ > 2 And cJ < n마지막품목행 Then
                 cJ = cJ + 1
-                With vxk.fp.Sheets(ct)
+                With frm인쇄.fp.Sheets(ct)
                     ' A configured marker of one character or less, after trimming, is treated as
                     ' unset, and the built-in text is used instead.
                     If config.cfgFORROW_EMP.Trim.Length <= 1 Then
@@ -625,28 +625,28 @@ Partial Public Class ILEST
                 End With
             End If
 
-            If vxk.fp.Sheets.Count > 0 Then
+            If frm인쇄.fp.Sheets.Count > 0 Then
                 ' The front sheet's original text in this cell is captured once, before it is
                 ' changed. It serves as the prefix for every page label.
-                Dim dh As String = vxk.fp.Sheets(0).Cells(2, 0).Text
-                For I As Integer = 0 To vxk.fp.Sheets.Count - 1
-                    With vxk.fp.Sheets(I)
+                Dim dh As String = frm인쇄.fp.Sheets(0).Cells(2, 0).Text
+                For I As Integer = 0 To frm인쇄.fp.Sheets.Count - 1
+                    With frm인쇄.fp.Sheets(I)
                         ' Page labels are added only when the first choice of the list is
                         ' selected. The front sheet extends its row 2, and later sheets extend
                         ' their row 0, with "page, separator, total pages".
                         If cb일자표시.SelectedIndex + 1 = 1 Then
                             If I = 0 Then
-                                .Cells(2, 0).Text = dh & util.PSTR(I + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820480) & util.PSTR(vxk.fp.Sheets.Count)
+                                .Cells(2, 0).Text = dh & util.PSTR(I + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820480) & util.PSTR(frm인쇄.fp.Sheets.Count)
                             Else
-                                .Cells(0, 0).Text = .Cells(0, 0).Text & dh & util.PSTR(I + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820486) & util.PSTR(vxk.fp.Sheets.Count)
+                                .Cells(0, 0).Text = .Cells(0, 0).Text & dh & util.PSTR(I + 1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820486) & util.PSTR(frm인쇄.fp.Sheets.Count)
                             End If
                         End If
                     End With
                 Next
-                vxk.is음수적색표시 = False
-                ' vws chooses between printing at once and showing the preview as a modal dialog.
+                frm인쇄.is음수적색표시 = False
+                ' is즉시인쇄 chooses between printing at once and showing the preview as a modal dialog.
                 ' Either way, every sheet is complete by this point.
-                If vws Then vxk.F즉시인쇄() Else vxk.ShowDialog()
+                If is즉시인쇄 Then frm인쇄.F즉시인쇄() Else frm인쇄.ShowDialog()
 
             Else
                 Call util.SIGN(enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820492), 2, enOkNhWuVuCNOPbMVj.eaFkVdCf4(1820514), True, False, True)

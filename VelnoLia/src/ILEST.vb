@@ -73,13 +73,13 @@ Partial Public Class ILEST
     Private vxf As String
     Private vxg As String
 
-    Private vxm As Integer
+    Private n출력열 As Integer
 
     ''' <summary>
     ''' Decimal keeps these money totals exact, and the page count and page range fields below use
     ''' Decimal as well.
     ''' </summary>
-    Private vxo As Decimal
+    Private d수량합계 As Decimal
     Private vxr As Decimal
     Private vxs As Decimal
     Private vxt As Decimal
@@ -88,7 +88,7 @@ Partial Public Class ILEST
     ''' <summary>
     ''' This is another untyped ArrayList, and it stays Nothing until created.
     ''' </summary>
-    Private vxw As System.Collections.ArrayList
+    Private al페이지소계 As System.Collections.ArrayList
 
 #Region " Windows Form Designer generated code "
 
