@@ -12,20 +12,20 @@ Imports System.Data.SqlClient
 Partial Public Class ItemGet
     Inherits System.Windows.Forms.Form
 
-    Private xrm As Boolean
-    Private xro As String
+    Private is수정됨 As Boolean
+    Private s작업구분 As String
     ''' <summary>
     ''' Shared connection for DbAppend, which opens it before the insert and closes it again after
     ''' commit or rollback.
     ''' </summary>
-    Private xrt As OleDbConnection
-    Private xru As OleDbCommand
+    Private cn품목DB As OleDbConnection
+    Private cmd품목 As OleDbCommand
     ''' <summary>
-    ''' Holds the setting read with key xsw; its characters 1, 2 and 3 supply the order length, the
+    ''' Holds the setting read with key s환경키; its characters 1, 2 and 3 supply the order length, the
     ''' management length and the use flag.
     ''' </summary>
-    Private xsv As String
-    Private xsw As String
+    Private s환경값 As String
+    Private s환경키 As String
 
     'DbAppend 기능~
     '(최초등록은 되지만, medgan에 등록하지는 않는다)
@@ -47,7 +47,7 @@ Partial Public Class ItemGet
             ' to 0 and the fallback below runs.
             If p대분류코드 > 0 Then
                 wh分류 = "WH(대분류) DRMDCZ(코드)=" & p대분류코드
-                ad7 = New OleDbDataAdapter(wh分류, xrt)
+                ad7 = New OleDbDataAdapter(wh分류, cn품목DB)
                 da7 = New DataTable
                 ad7.Fill(da7)
                 If da7.Rows.Count = 0 Then p대분류코드 = 0
@@ -59,7 +59,7 @@ Partial Public Class ItemGet
             If p대분류코드 = 0 Then
                 '첫번째 우선순위 비의료로찾는다.
                 wh分류 = "WH(대분류) DRMDCZ(비의료_)="
-                ad7 = New OleDbDataAdapter(wh分류, xrt)
+                ad7 = New OleDbDataAdapter(wh分류, cn품목DB)
                 da7 = New DataTable
                 ad7.Fill(da7)
                 If da7.Rows.Count > 0 Then
@@ -81,11 +81,11 @@ Partial Public Class ItemGet
         End If
 
 
-        xsv = cfgRead(xsw, "item", "")  'SIZE
-        Dim i오더길이 As Integer = CInt(drVAL(SUBS(xsv, 1, 1), True))
-        Dim i관리길이 As Integer = CInt(drVAL(SUBS(xsv, 2, 1), True))
+        s환경값 = cfgRead(s환경키, "item", "")  'SIZE
+        Dim i오더길이 As Integer = CInt(drVAL(SUBS(s환경값, 1, 1), True))
+        Dim i관리길이 As Integer = CInt(drVAL(SUBS(s환경값, 2, 1), True))
 
-        Dim iUSE As Integer = CInt(drVAL(SUBS(xsv, 3, 1), True))
+        Dim iUSE As Integer = CInt(drVAL(SUBS(s환경값, 3, 1), True))
 
         ' A use flag of 0 zeroes both lengths.
         If iUSE = 0 Then
@@ -100,33 +100,33 @@ Partial Public Class ItemGet
         End If
 
 
-        xrt.Open()
-        xru = xrt.CreateCommand
+        cn품목DB.Open()
+        cmd품목 = cn품목DB.CreateCommand
 
         '트랜잭션이 무조건 우선입니다_
         Dim trn As OleDbTransaction
         ' OleDb refuses to run a command on a connection with a pending transaction unless the
         ' command carries that transaction.
-        trn = xrt.BeginTransaction : xru.Transaction = trn
+        trn = cn품목DB.BeginTransaction : cmd품목.Transaction = trn
 
 
         Dim ix As Integer
         Try
             ' OleDb binds ? placeholders by position, not by name, so the values must be added in
             ' the order 품명, 관리코드, 규격.
-            xru.CommandText = "insert item(대분류,품명,오더,관리,관리코드,규격) values(" & p대분류코드 & "," & _
+            cmd품목.CommandText = "insert item(대분류,품명,오더,관리,관리코드,규격) values(" & p대분류코드 & "," & _
                 "?," & i오더길이 & "," & i관리길이 & ",?,?)"
-            xru.Parameters.AddWithValue("@품명", If(p품명, ""))
-            xru.Parameters.AddWithValue("@관리코드", If(p관리코드, ""))
-            xru.Parameters.AddWithValue("@규격", If(p규격, ""))
-            xru.ExecuteNonQuery()
+            cmd품목.Parameters.AddWithValue("@품명", If(p품명, ""))
+            cmd품목.Parameters.AddWithValue("@관리코드", If(p관리코드, ""))
+            cmd품목.Parameters.AddWithValue("@규격", If(p규격, ""))
+            cmd품목.ExecuteNonQuery()
             ' Cleared so the following select runs without leftover parameters.
-            xru.Parameters.Clear()
+            cmd품목.Parameters.Clear()
 
             ' Read inside the same transaction before commit, so it is the highest key at that
             ' moment.
-            xru.CommandText = "select max(drmdcz) from Item"
-            ix = xru.ExecuteScalar
+            cmd품목.CommandText = "select max(drmdcz) from Item"
+            ix = cmd품목.ExecuteScalar
             trn.Commit()
 
         Catch ex As Exception
@@ -145,25 +145,25 @@ Partial Public Class ItemGet
             ix = 0
         End Try
 
-        xrt.Close()
+        cn품목DB.Close()
         Return ix
     End Function
 
     Private Sub ItemGet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If xro = "단가바코드" AndAlso Me.DialogResult = System.Windows.Forms.DialogResult.Cancel Then 품목삭제()
+        If s작업구분 = "단가바코드" AndAlso Me.DialogResult = System.Windows.Forms.DialogResult.Cancel Then 품목삭제()
     End Sub
 
     Private Sub ItemGet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' FormClosing runs before FormClosed; answering No cancels the close, so FormClosed does
         ' not run.
-        If xrm AndAlso Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then
+        If is수정됨 AndAlso Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then
             If MsgBox("품목생성중인데~수정사항은 없는가 확인요청!", MsgBoxStyle.YesNo, "Check!") = MsgBoxResult.No Then
                 e.Cancel = True : Exit Sub
             End If
         End If
 
         ' Each textbox value is stored as the next code only when its numbering setting equals 2.
-        If xro <> "품목생성" Then
+        If s작업구분 <> "품목생성" Then
             If cfg숫자("코드자동번호", "부여", "") = 2 Then cfg("Item대분류_다음코드", tb품명.Text)
             If cfg숫자("product규격자동번호", "부여", "") = 2 Then cfg("Item규격_다음코드", tb규격.Text)
             If cfg숫자("예약바수신입자동번호", "부여", "") = 2 Then cfg("Item관리코드_다음코드", tb관리코드.Text)

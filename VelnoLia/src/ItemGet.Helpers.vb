@@ -1,7 +1,7 @@
 Partial Public Class ItemGet
 
     ''' <summary>
-    ''' The 24 price boxes that the automatic unit-price rule fills, at the rate indexes 1 to 24 of xta
+    ''' The 24 price boxes that the automatic unit-price rule fills, at the rate indexes 1 to 24 of a자동계산식
     ''' (the order AutoInpr stores them in; index 0 is 입고가, 25 the digit setting).
     ''' </summary>
     Private ReadOnly Property _자동단가TB As TextBox()
@@ -42,7 +42,7 @@ Partial Public Class ItemGet
     ''' The product card filled the boxes: the item counts as edited. Cancel leaves it as it was.
     ''' </summary>
     Private Sub EndEdit(ByVal sender As Object, ByVal e As System.EventArgs)
-        xtn(sender, e)
+        입력값_TextChanged(sender, e)
     End Sub
 
     Private Sub SqlEdit(ByVal sender As Object, ByVal e As System.EventArgs)

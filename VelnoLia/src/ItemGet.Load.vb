@@ -5,32 +5,32 @@ Partial Public Class ItemGet
 
     ''' <summary>
     ''' Load handler that builds the whole entry screen in one fixed order: settings-driven layout
-    ''' first, then the category list and the product row read over xrt, then the field fills, and
-    ''' last the TextChanged wiring, so none of the programmatic fills reach xtn.
+    ''' first, then the category list and the product row read over cn품목DB, then the field fills, and
+    ''' last the TextChanged wiring, so none of the programmatic fills reach 입력값_TextChanged.
     ''' </summary>
     Private Sub ItemGet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         ' The counter goes up on every load, and nothing in this handler lowers it.
         config.x모달창카운트 = config.x모달창카운트 + 1
         '
-        xtg.Add(ctm최근검색1)
-        xtg.Add(ctm최근검색2)
-        xtg.Add(ctm최근검색3)
-        xtg.Add(ctm최근검색4)
-        xtg.Add(ctm최근검색5)
-        xtg.Add(ctm최근검색6)
-        xtg.Add(ctm최근검색7)
-        xtg.Add(ctm최근검색8)
-        xtg.Add(ctm최근검색9)
-        xtg.Add(ctm최근검색10)
-        ' The stored string is split into ten entries, one for each control added to xtg above.
+        al최근검색메뉴.Add(ctm최근검색1)
+        al최근검색메뉴.Add(ctm최근검색2)
+        al최근검색메뉴.Add(ctm최근검색3)
+        al최근검색메뉴.Add(ctm최근검색4)
+        al최근검색메뉴.Add(ctm최근검색5)
+        al최근검색메뉴.Add(ctm최근검색6)
+        al최근검색메뉴.Add(ctm최근검색7)
+        al최근검색메뉴.Add(ctm최근검색8)
+        al최근검색메뉴.Add(ctm최근검색9)
+        al최근검색메뉴.Add(ctm최근검색10)
+        ' The stored string is split into ten entries, one for each control added to al최근검색메뉴 above.
         Dim 최근검색어 As String() = drSPLIT(cfgRead(C최근검색어, "", ""), ASPACE(cfgVersion, 2), 10, 1000)
         Dim i As Integer
 
         ' The loop reads indices 0 to 9, so the array from drSPLIT must have at least ten entries,
         ' which matches the count of 10 passed to it.
         For i = 0 To 9
-            xtg(i).Text = 최근검색어(i)
+            al최근검색메뉴(i).Text = 최근검색어(i)
         Next
         '
         If is포스 Then
@@ -57,16 +57,16 @@ Partial Public Class ItemGet
 
 
         End If
-        ' The title shows xro followed by xrq in brackets, so the mode and the record key are both
+        ' The title shows s작업구분 followed by n품목코드 in brackets, so the mode and the record key are both
         ' visible.
-        Me.Text = "제품등록-정보입력 ::" & xro & "[" & xrq & "]"
+        Me.Text = "제품등록-정보입력 ::" & s작업구분 & "[" & n품목코드 & "]"
         '
         '
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        ' bt제조처리 stays enabled only when svFJEJO is 1 and ItemRead for xrq returns none of 0, 2 or
+        ' bt제조처리 stays enabled only when svFJEJO is 1 and ItemRead for n품목코드 returns none of 0, 2 or
         ' 3; ASCAN gives -1 when there is no match.
         If config.svFJEJO = 1 Then
-            If ASCAN(New Integer() {0, 2, 3}, ItemUT.ItemRead(CEN_분주, xrq, False, False)) > -1 Then
+            If ASCAN(New Integer() {0, 2, 3}, ItemUT.ItemRead(CEN_분주, n품목코드, False, False)) > -1 Then
                 Me.bt제조처리.Enabled = False
             Else
             End If
@@ -86,11 +86,11 @@ Partial Public Class ItemGet
 
 
         '레지스트리 있는것 읽기
-        xsv = cfgRead(xsw, C차수선택, "")
+        s환경값 = cfgRead(s환경키, C차수선택, "")
         ' With no stored value, five "T" characters are used, so the one-character read at
         ' position 3 below yields "T".
-        If xsv = "" Then
-            xsv = "TTTTT"
+        If s환경값 = "" Then
+            s환경값 = "TTTTT"
         End If
 
         '
@@ -102,7 +102,7 @@ Partial Public Class ItemGet
         'MAKE:차수,사진,세무,재고,입출고가,색상
 
         'Make:차수
-        Me.ck선택사항기억.Checked = BooIF(SUBS(xsv, 3, 1) = "T", T, F)
+        Me.ck선택사항기억.Checked = BooIF(SUBS(s환경값, 3, 1) = "T", T, F)
 
         ' The check is inverted against the setting: a stored 0 checks the box, and any other
         ' number clears it.
@@ -142,15 +142,15 @@ Partial Public Class ItemGet
 
         ' The connection stays open until the close below, because the category fill, the row fill
         ' and the code-count queries all run on it.
-        xrt.Open()
+        cn품목DB.Open()
         Try
-        Dim mycmd As OleDbCommand = xrt.CreateCommand
+        Dim mycmd As OleDbCommand = cn품목DB.CreateCommand
         ' COMBO1
         Dim sql As String = ĈOMBO1
-        Dim da As New OleDbDataAdapter(sql, xrt)
+        Dim da As New OleDbDataAdapter(sql, cn품목DB)
         Dim sqlds As New DataTable
         da.Fill(sqlds)
-        ' The sort sets the order in which xsf and xsg are built. Index i in xsf therefore matches
+        ' The sort sets the order in which a대분류콤보코드 and a대분류목록 are built. Index i in a대분류콤보코드 therefore matches
         ' item i in cb대분류, which lets the ASCAN result later serve directly as SelectedIndex.
         sqlds.DefaultView.Sort = "대분류"
 
@@ -162,10 +162,10 @@ Partial Public Class ItemGet
             '
             '
             trds = sqlds.DefaultView(i)
-            AADD(xsf, trds("대분류"))
+            AADD(a대분류콤보코드, trds("대분류"))
             ' The display text is the code padded to width 5 by RSPACE, then dr20, then the
             ' category name.
-            arrStrADD(xsg, ((RSPACE(trds("대분류"), 5) & dr20) & trds("대분류명")))
+            arrStrADD(a대분류목록, ((RSPACE(trds("대분류"), 5) & dr20) & trds("대분류명")))
 
 
             trds = Nothing
@@ -173,60 +173,60 @@ Partial Public Class ItemGet
         Next
 
         '대분류
-        Me.cb대분류.DataSource = xsg
+        Me.cb대분류.DataSource = a대분류목록
 
         '
-        xsa = New OleDbDataAdapter("SELECTRY * FROM BASIC WHERE 내부코드=" & (CStr(xrq)), xrt)
-        ' xry receives the BASIC row whose 내부코드 equals xrq, so it holds at most that product.
-        xry = New DataTable
-        xsa.Fill(xry)
-        xrz = New DataTable
-        ' xrz is copied before any code assignment below, so it keeps 카드사지정코드 exactly as it was
+        da품목 = New OleDbDataAdapter("SELECTRY * FROM BASIC WHERE 내부코드=" & (CStr(n품목코드)), cn품목DB)
+        ' dt품목 receives the BASIC row whose 내부코드 equals n품목코드, so it holds at most that product.
+        dt품목 = New DataTable
+        da품목.Fill(dt품목)
+        dt품목원본 = New DataTable
+        ' dt품목원본 is copied before any code assignment below, so it keeps 카드사지정코드 exactly as it was
         ' read.
-        xrz = xry.Copy
+        dt품목원본 = dt품목.Copy
         ''카드사의 경우 신규입력 - 코드
         If config.cfgFWORK = 38 _
-            AndAlso xry.Rows.Count > 0 Then
+            AndAlso dt품목.Rows.Count > 0 Then
             ' A code is only generated when the column is empty, so an existing code is never
             ' replaced.
-            If xry.Rows(0).Item("카드사지정코드") = "" Then
-                With xry.Rows(0)
+            If dt품목.Rows(0).Item("카드사지정코드") = "" Then
+                With dt품목.Rows(0)
                     ' For a new entry the rows sharing the same 대분류 are counted. A count of 0
                     ' gives STRZERO(대분류, 4); otherwise the count plus one is used, so a count of 3
                     ' gives STRZERO(4, 8).
-                    If xro = "신규입력" Then
-                        xrp = .Item("대분류")
+                    If s작업구분 = "신규입력" Then
+                        n대분류 = .Item("대분류")
                         Dim xnum1 As Integer
                         ' With the Excel backend the category is compared as quoted text and the
                         ' scalar is parsed through drVAL; other backends compare it unquoted and
                         ' read the scalar as a number.
                         If config.XDB = 디비_엑셀 Then
-                            mycmd.CommandText = "SELECTRY count(*) FROM BASIC WHERE 대분류='" & CStr(xrp) & "' And  카드사지정코드 like '%'"
+                            mycmd.CommandText = "SELECTRY count(*) FROM BASIC WHERE 대분류='" & CStr(n대분류) & "' And  카드사지정코드 like '%'"
                             Dim xstr1 As String = NullToStr(mycmd.ExecuteScalar)
                             xnum1 = CInt(drVAL(xstr1, True))
                         Else
-                            mycmd.CommandText = "SELECTRY count(*) FROM BASIC WHERE 대분류=" & CStr(xrp)
+                            mycmd.CommandText = "SELECTRY count(*) FROM BASIC WHERE 대분류=" & CStr(n대분류)
                             xnum1 = CInt(NullToNum(mycmd.ExecuteScalar))
                         End If
                         '
                         If xnum1 = 0 Then
-                            .Item("카드사지정코드") = STRZERO(xrp, 4) '제품군 대분류 (코드값으로 바꾸어야 할 필요가 있음.)
+                            .Item("카드사지정코드") = STRZERO(n대분류, 4) '제품군 대분류 (코드값으로 바꾸어야 할 필요가 있음.)
                         Else
                             .Item("카드사지정코드") = STRZERO(xnum1 + 1, 8) '제품의 9,10자리1~99까지)
                         End If
                     Else
                         ' For an existing item the code becomes characters 1 to 8 of 관리코드.
-                        .Item("카드사지정코드") = prtSUBS(xry.Rows(0).Item("관리코드"), 1, 8)
+                        .Item("카드사지정코드") = prtSUBS(dt품목.Rows(0).Item("관리코드"), 1, 8)
                     End If
                 End With
             End If
         End If
         Finally
-            xrt.Close()
+            cn품목DB.Close()
         End Try
         ''실제 자료가 없을 경우 메시지 처리
-        If xry.Rows.Count = 0 Then
-            MsgBox("데이터가 유효하지 않습니다." & CStr(xrq), MsgBoxStyle.Exclamation, "")
+        If dt품목.Rows.Count = 0 Then
+            MsgBox("데이터가 유효하지 않습니다." & CStr(n품목코드), MsgBoxStyle.Exclamation, "")
             Call Me.Close()
             Exit Sub
         End If
@@ -268,7 +268,7 @@ Partial Public Class ItemGet
         '
         '
         '
-        With xry.Rows(0)
+        With dt품목.Rows(0)
             Me.tb품명.Text = .Item("품명")
             Me.tb규격.Text = .Item("규격")
             Me.tb관리코드.Text = .Item("관리코드")
@@ -286,14 +286,14 @@ Partial Public Class ItemGet
             '''''' - 주문수량제한
             cb샵연동.SelectedIndex = IntIF(제품코드정보.is샵연동, 1, 0)
             '''''
-            xss = Me.tb품명.Text
-            xst = Me.tb규격.Text
-            xsu = Me.tb관리코드.Text
+            s원품명 = Me.tb품명.Text
+            s원규격 = Me.tb규격.Text
+            s원관리코드 = Me.tb관리코드.Text
             Me.tb단위.Text = .Item("단위")
             ' Only element 1 of the F본사재고 result is displayed.
-            Me.tb현재고.Text = disp수량단가원본값(C본사재고.F본사재고(F, xrq, .Item("재고"), F)(1))
+            Me.tb현재고.Text = disp수량단가원본값(C본사재고.F본사재고(F, n품목코드, .Item("재고"), F)(1))
             If config.cfgFJUNINP5 = 5 Then
-                Me.tb박스재고.Text = TRA(C박스재고.F박스재고(F, xrq, .Item("박스재고"))(1), xxPIC박스, , -1, -1)
+                Me.tb박스재고.Text = TRA(C박스재고.F박스재고(F, n품목코드, .Item("박스재고"))(1), xxPIC박스, , -1, -1)
             End If
             Me.tb비고.Text = NullToStr(.Item("비고"))
             Me.tb비고2.Text = NullToStr(.Item("비고2"))
@@ -322,17 +322,17 @@ Partial Public Class ItemGet
             '
             Me.dt등록일.Value = CTOD(.Item("등록일"))
             '
-            xsy = New ArrayList
+            al사진목록 = New ArrayList
             '
             'MAKE:사진갯수
             Me.lb사진갯수.Text = ""
-            ' The photo count and both navigation buttons start hidden, with xsz reset to 0,
+            ' The photo count and both navigation buttons start hidden, with n사진순번 reset to 0,
             ' before any photo routine runs.
             Me.lb사진갯수.Visible = F
             '  Make:사진버튼
             Me.bt이전.Visible = F
             Me.bt다음.Visible = F
-            xsz = 0
+            n사진순번 = 0
             '
             'MAKE:사진
             '사진 - % 제품등록준비 이후에는 자동으로 채워지나, 변환후에는 일괄로...
@@ -359,12 +359,12 @@ Partial Public Class ItemGet
             '
             'MAKE:대분류
             '
-            i = ASCAN(xsf, .Item("대분류"))
+            i = ASCAN(a대분류콤보코드, .Item("대분류"))
             ' On a miss, a new entry with more than one category defaults to index 1; every other
             ' case falls back to index 0.
             If i > -1 Then
                 cb대분류.SelectedIndex = i
-            ElseIf (xro = "신규입력" And xsf.Length > 1) Then
+            ElseIf (s작업구분 = "신규입력" And a대분류콤보코드.Length > 1) Then
                 '있고 신규입력일 경우 0번째가 아니라 1번째 것을 기본으로 도입
                 cb대분류.SelectedIndex = 1
             Else
@@ -373,15 +373,15 @@ Partial Public Class ItemGet
             '
             '구분
             cb품목구분.DataSource = config.a품목구분
-            xso = .Item("구분")
+            n품목구분 = .Item("구분")
             ' An out-of-range 구분 is clamped to 0: with four entries in a품목구분, a stored 7 selects
             ' item 0.
-            If (xso >= 0) And (xso <= config.a품목구분.Length - 1) Then
+            If (n품목구분 >= 0) And (n품목구분 <= config.a품목구분.Length - 1) Then
             Else
-                xso = 0
+                n품목구분 = 0
             End If
-            cb품목구분.SelectedIndex = xso
-            cb품목구분.Text = config.a품목구분(xso)
+            cb품목구분.SelectedIndex = n품목구분
+            cb품목구분.Text = config.a품목구분(n품목구분)
 
             ' The combo is filled and selected either way, but it can only be changed when svFJEJO
             ' is 1.
@@ -391,15 +391,15 @@ Partial Public Class ItemGet
             '
             'make:세무
             Me.cb세무처리.DataSource = config.a세무처리
-            xsp = .Item("세무")
+            n세무처리 = .Item("세무")
             ' 세무 is clamped the same way, against the length of a품목구분's sibling list a세무처리.
-            If (xsp >= 0) And (xsp <= config.a세무처리.Length - 1) Then
+            If (n세무처리 >= 0) And (n세무처리 <= config.a세무처리.Length - 1) Then
             Else
-                xsp = 0
+                n세무처리 = 0
             End If
 
-            Me.cb세무처리.SelectedIndex = xsp
-            Me.cb세무처리.Text = config.a세무처리(xsp)
+            Me.cb세무처리.SelectedIndex = n세무처리
+            Me.cb세무처리.Text = config.a세무처리(n세무처리)
             Dim ss分類 As String
             ss分類 = NullToStr(.Item("분류"))
             xuz(ss分類)
@@ -424,12 +424,12 @@ Partial Public Class ItemGet
                 Me.pn육류이력제.Visible = T
             End If
             '
-            xtd = NullToNum(.Item("매입처"))
+            n매입처 = NullToNum(.Item("매입처"))
             ' The supplier name is looked up only for a positive 매입처, and only in that case is xtf
             ' cleared.
-            If xtd > 0 Then
+            If n매입처 > 0 Then
 
-                Me.tb매입처.Text = DBUtil.GuraeRead("거래처명", xtd, False, False)
+                Me.tb매입처.Text = DBUtil.GuraeRead("거래처명", n매입처, False, False)
                 xtf = F
             End If
             xvk(ss分類)
@@ -459,7 +459,7 @@ Partial Public Class ItemGet
 
         End With
         '
-        If xro <> "신규입력" Then
+        If s작업구분 <> "신규입력" Then
             ' This block runs only for existing records. The captions are reset first, and then
             ' each empty field whose C필수입력 setting is 2 and whose default is configured gets that
             ' default, with its caption turned red.
@@ -501,12 +501,12 @@ Partial Public Class ItemGet
 
         tb품명.Focus()
 
-        If xro = "신규입력" Then
+        If s작업구분 = "신규입력" Then
             '
             tb품명.SelectionLength = 0
         End If
         '
-        If config.cfgFWORK = 38 And Not (xro = "신규입력") Then
+        If config.cfgFWORK = 38 And Not (s작업구분 = "신규입력") Then
             ' tb비고3 is hidden only in the 38 branch for existing records; every other case
             ' disables bt제품카드 instead, so that button is only usable in that branch.
             tb비고3.Visible = F
@@ -518,11 +518,11 @@ Partial Public Class ItemGet
         '자동단가계산환경enab
         bt자동단가계산환경.Enabled = F
         ' The button starts disabled and is enabled only when F특수업종(5) holds and the setting is 1;
-        ' in that case xta is also filled with 26 parts of the stored formula.
+        ' in that case a자동계산식 is also filled with 26 parts of the stored formula.
         If MainUt.F특수업종(5) Then
             If cfg숫자(cfgCurrentUserID, c자동계산사용, "") = 1 Then
                 bt자동단가계산환경.Enabled = T
-                xta = drSPLIT(cfgRead(C자동계산식, "", ""), "|", 26, 1000)
+                a자동계산식 = drSPLIT(cfgRead(C자동계산식, "", ""), "|", 26, 1000)
             End If
         End If
 
@@ -534,7 +534,7 @@ Partial Public Class ItemGet
         ' A setting of 1 gives a drop-down height of 50 items, and any other value gives 5.
         Me.cb대분류.MaxDropDownItems = 분류갯수
         '
-        xrn = T
+        is로드완료 = T
 
         'MAKE;옵션제품명수정 처리
 
@@ -545,12 +545,12 @@ Partial Public Class ItemGet
         System.Windows.Forms.Cursor.Current = Cursors.Arrow
         '텍스트박스이벤트연결
         Dim ctl As Control
-        ' Handlers are attached last so that the programmatic fills above do not fire xtn.
+        ' Handlers are attached last so that the programmatic fills above do not fire 입력값_TextChanged.
         ' Me.Controls lists only the form's direct children, so text boxes on the tab pages and
         ' panels are not wired here.
         For Each ctl In Me.Controls
             If TypeOf ctl Is TextBox Then
-                AddHandler ctl.TextChanged, AddressOf xtn
+                AddHandler ctl.TextChanged, AddressOf 입력값_TextChanged
             Else
             End If
         Next

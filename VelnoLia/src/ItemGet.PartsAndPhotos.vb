@@ -5,27 +5,27 @@ Partial Public Class ItemGet
     ''' Event handlers xva and xvg return at once while this flag is False, so selection changes
     ''' and validation do nothing until it is set.
     ''' </summary>
-    Private xrn As Boolean
+    Private is로드완료 As Boolean
     ''' <summary>
     ''' This number is placed, in quotes, into the SET clause of both update commands in xvc and
     ''' xvd.
     ''' </summary>
-    Private xrq As Integer
+    Private n품목코드 As Integer
     ''' <summary>
     ''' Price text boxes, read and written as consecutive 15-character slots by xvk and xvl; the
     ''' box at index 14 uses a three-decimal format.
     ''' </summary>
     Private xsh() As TextBox
     ''' <summary>
-    ''' Photo paths for the picture box, filled by xve or xvf and walked with xsz by the
+    ''' Photo paths for the picture box, filled by xve or xvf and walked with n사진순번 by the
     ''' previous and next buttons.
     ''' </summary>
-    Private xsy As ArrayList
+    Private al사진목록 As ArrayList
     ''' <summary>
-    ''' Zero-based position of the photo shown now in xsy; the counter label shows it plus one.
+    ''' Zero-based position of the photo shown now in al사진목록; the counter label shows it plus one.
     ''' </summary>
-    Private xsz As Integer
-    Private xta() As String
+    Private n사진순번 As Integer
+    Private a자동계산식() As String
 
 #Region "  품목 부위 Data Display"
 
@@ -116,8 +116,8 @@ Partial Public Class ItemGet
             ' the 대분류코드 setting. For example, a value whose fourth character is 3 calls xux
             ' and selects index 3. Any other digit keeps the defaults from xut.
             If tb부위.Text.Length = 0 Then
-                xsv = UTIL.cfgRead(xsw, "대분류코드", "")
-                Select Case UTIL.drVAL(UTIL.SUBS(xsv, 4, 1), True)
+                s환경값 = UTIL.cfgRead(s환경키, "대분류코드", "")
+                Select Case UTIL.drVAL(UTIL.SUBS(s환경값, 4, 1), True)
                     Case 1
                         Call xuy()
                         cb쇠고기_돼지_주류.SelectedIndex = 1
@@ -222,7 +222,7 @@ Partial Public Class ItemGet
             cb부위코드.Items.Add(xsx(i)(0) & "  " & xsx(i)(1))
         Next
 
-        ' Setting SelectedIndex here raises xva, which may overwrite tb부위 or tb비고 if xrn is
+        ' Setting SelectedIndex here raises xva, which may overwrite tb부위 or tb비고 if is로드완료 is
         ' already True.
         If foundIndex > -1 Then
             cb부위코드.SelectedIndex = foundIndex
@@ -243,7 +243,7 @@ Partial Public Class ItemGet
     ''' into tb부위.
     ''' </summary>
     Private Sub xva(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb부위코드.SelectedIndexChanged
-        If xrn = False Then
+        If is로드완료 = False Then
 
 
             Return
@@ -280,28 +280,28 @@ Partial Public Class ItemGet
 #Region "  .xvc"
 
     ''' <summary>
-    ''' Updates 관리번호 to xrq on rows whose 관리코드 equals the text box value, using a new connection
+    ''' Updates 관리번호 to n품목코드 on rows whose 관리코드 equals the text box value, using a new connection
     ''' for each click.
     ''' </summary>
     Private Sub xvc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt관리코드.Click
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
         Try
         conn.Open()
-        xru = conn.CreateCommand
+        cmd품목 = conn.CreateCommand
 
         ' The Jet engine gets bracketed table and column names, and other engines get plain
         ' names. Both forms pass the code as a positional "?" parameter, which OleDb binds by
         ' order rather than by name.
         If config.XDB = "JET OLEDB:ENGINE" Then
-            Me.xru.CommandText = "UPDATE [품목] SET [관리번호] = '" & xrq & "' WHERE [관리코드]= ?"
+            Me.cmd품목.CommandText = "UPDATE [품목] SET [관리번호] = '" & n품목코드 & "' WHERE [관리코드]= ?"
         Else
-            Me.xru.CommandText = "UPDATE 품목 SET 관리번호 = '" & xrq & "' WHERE 관리코드= ?"
+            Me.cmd품목.CommandText = "UPDATE 품목 SET 관리번호 = '" & n품목코드 & "' WHERE 관리코드= ?"
         End If
-        xru.Parameters.AddWithValue("@관리코드", tb관리코드.Text)
+        cmd품목.Parameters.AddWithValue("@관리코드", tb관리코드.Text)
 
         ' A positive result shows the duplicate warning, and any other result shows the change
         ' message. The connection is closed only after the message box is dismissed.
-        If xru.ExecuteScalar > 0 Then
+        If cmd품목.ExecuteScalar > 0 Then
             MsgBox("중복되는 관리코드가 있습니다", MsgBoxStyle.Critical, "확인")
 
         Else
@@ -318,22 +318,22 @@ Partial Public Class ItemGet
 #Region "  .xvd"
 
     ''' <summary>
-    ''' Same flow as xvc, but it sets 비고1 to xrq and matches 관리코드 against the note box text.
+    ''' Same flow as xvc, but it sets 비고1 to n품목코드 and matches 관리코드 against the note box text.
     ''' </summary>
     Private Sub xvd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt비고.Click
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
         Try
         conn.Open()
-        xru = conn.CreateCommand
+        cmd품목 = conn.CreateCommand
 
         If config.XDB = "JET OLEDB:ENGINE" Then
-            Me.xru.CommandText = "UPDATE [품목] SET [비고1] = '" & xrq & "' WHERE [관리코드]= ?"
+            Me.cmd품목.CommandText = "UPDATE [품목] SET [비고1] = '" & n품목코드 & "' WHERE [관리코드]= ?"
         Else
-            Me.xru.CommandText = "UPDATE 품목 SET  비고1 = '" & xrq & "' WHERE 관리코드= ?"
+            Me.cmd품목.CommandText = "UPDATE 품목 SET  비고1 = '" & n품목코드 & "' WHERE 관리코드= ?"
         End If
-        xru.Parameters.AddWithValue("@관리코드", tb비고.Text)
+        cmd품목.Parameters.AddWithValue("@관리코드", tb비고.Text)
 
-        If xru.ExecuteScalar > 0 Then
+        If cmd품목.ExecuteScalar > 0 Then
             MsgBox("중복되는 관리코드가 있습니다", MsgBoxStyle.Critical, "확인")
 
         Else
@@ -365,29 +365,29 @@ Partial Public Class ItemGet
         If path.Length > 0 AndAlso UTIL.drRIGHT(path, 1) <> "\" Then path = path & "\"
         files = UTIL.drSPLIT(lb품목사진.Text, ";", 0, 1000) ' 1000개 사진까지만 지원합니다.
 
-        xsy = New ArrayList
+        al사진목록 = New ArrayList
 
         For i = 0 To files.Length - 1
             ' Names that drAT reports as 0 against "SUSICFG" get the configured 품목 folder
             ' prepended, and other names are kept as written.
             If UTIL.drAT("SUSICFG", files(i).ToLower, False) = 0 Then
-                xsy.Add(path & files(i))
+                al사진목록.Add(path & files(i))
             Else
-                xsy.Add(files(i))
+                al사진목록.Add(files(i))
             End If
         Next
 
-        If xsy.Count > 0 Then
-            lb사진갯수.Text = "1/" & UTIL.PSTR(xsy.Count)
+        If al사진목록.Count > 0 Then
+            lb사진갯수.Text = "1/" & UTIL.PSTR(al사진목록.Count)
 
             ' A failed image assignment is ignored so that the counter and navigation still
             ' appear.
             Try
-                pb품목사진.ImageLocation = xsy(0)
+                pb품목사진.ImageLocation = al사진목록(0)
             Catch ex As Exception
 
             End Try
-            xsz = 0
+            n사진순번 = 0
             lb사진갯수.Visible = True
             bt이전.Visible = True
             bt다음.Visible = True
@@ -420,23 +420,23 @@ Partial Public Class ItemGet
 
         With dir
             If .Exists Then
-                xsy = New ArrayList()
+                al사진목록 = New ArrayList()
                 Try
                     For Each file In .GetFiles(tb관리코드.Text.Trim & "?.jpg")
-                        xsy.Add(file.FullName)
+                        al사진목록.Add(file.FullName)
                     Next
                     ' Sorting by full path makes the photo order follow the file names. If the
                     ' search throws, the list keeps whatever was collected so far.
-                    xsy.Sort()
+                    al사진목록.Sort()
 
                 Catch ex As Exception
 
                 End Try
 
-                If xsy.Count > 0 Then
-                    lb사진갯수.Text = "1/" & UTIL.PSTR(xsy.Count)
-                    pb품목사진.ImageLocation = xsy(0)
-                    xsz = 0
+                If al사진목록.Count > 0 Then
+                    lb사진갯수.Text = "1/" & UTIL.PSTR(al사진목록.Count)
+                    pb품목사진.ImageLocation = al사진목록(0)
+                    n사진순번 = 0
                     lb사진갯수.Visible = True
                     bt이전.Visible = True
                     bt다음.Visible = True
@@ -449,12 +449,12 @@ Partial Public Class ItemGet
 #Region "  .xvg"
 
     ''' <summary>
-    ''' Runs the automatic photo search after the code box loses focus, but only once xrn is
+    ''' Runs the automatic photo search after the code box loses focus, but only once is로드완료 is
     ''' True and a photo folder is configured.
     ''' </summary>
     Private Sub xvg(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb관리코드.Validated
 
-        If xrn = False Or UTIL.cfgRead("품목", "", "").Length = 0 Then
+        If is로드완료 = False Or UTIL.cfgRead("품목", "", "").Length = 0 Then
             Return
         End If
 
@@ -467,33 +467,33 @@ Partial Public Class ItemGet
 
     ''' <summary>
     ''' Moves one photo forward and stops at the last one. For example, with three photos and
-    ''' xsz at 2, the condition 2+1=3 returns without change, and the label stays "3/3".
+    ''' n사진순번 at 2, the condition 2+1=3 returns without change, and the label stays "3/3".
     ''' </summary>
     Private Sub xvh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt다음.Click
-        If xsy.Count = 0 Or xsz + 1 = xsy.Count Then
+        If al사진목록.Count = 0 Or n사진순번 + 1 = al사진목록.Count Then
             Return
         End If
 
-        xsz = xsz + 1
-        pb품목사진.ImageLocation = xsy(xsz)
-        lb사진갯수.Text = UTIL.PSTR(xsz + 1) & "/" & UTIL.PSTR(xsy.Count)
+        n사진순번 = n사진순번 + 1
+        pb품목사진.ImageLocation = al사진목록(n사진순번)
+        lb사진갯수.Text = UTIL.PSTR(n사진순번 + 1) & "/" & UTIL.PSTR(al사진목록.Count)
     End Sub
 #End Region
 
 #Region "  .xvi"
 
     ''' <summary>
-    ''' Moves one photo back and stops at the first. The label shows xsz+1 over the total, such
+    ''' Moves one photo back and stops at the first. The label shows n사진순번+1 over the total, such
     ''' as "1/3" after stepping back from the second photo.
     ''' </summary>
     Private Sub xvi(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt이전.Click
-        If xsy.Count = 0 Or xsz = 0 Then
+        If al사진목록.Count = 0 Or n사진순번 = 0 Then
             Return
         End If
 
-        xsz = xsz - 1
-        pb품목사진.ImageLocation = xsy(xsz)
-        lb사진갯수.Text = UTIL.PSTR(xsz + 1) & "/" & UTIL.PSTR(xsy.Count)
+        n사진순번 = n사진순번 - 1
+        pb품목사진.ImageLocation = al사진목록(n사진순번)
+        lb사진갯수.Text = UTIL.PSTR(n사진순번 + 1) & "/" & UTIL.PSTR(al사진목록.Count)
 
     End Sub
 #End Region
@@ -608,14 +608,14 @@ Partial Public Class ItemGet
 #Region " .xvn"
 
     ''' <summary>
-    ''' Opens the automatic unit-price settings dialog. Only an OK result reloads xta from the
+    ''' Opens the automatic unit-price settings dialog. Only an OK result reloads a자동계산식 from the
     ''' 환경 setting, split on "|", so that changes made in the dialog take effect here.
     ''' </summary>
     Private Sub xvn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt자동단가계산환경.Click
         Dim dlg As New AutoInpr
 
         If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
-            xta = UTIL.drSPLIT(UTIL.cfgRead("환경", "", ""), "|", 26, 1000)
+            a자동계산식 = UTIL.drSPLIT(UTIL.cfgRead("환경", "", ""), "|", 26, 1000)
         End If
         dlg.Dispose()
     End Sub

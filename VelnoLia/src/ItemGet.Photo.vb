@@ -8,7 +8,7 @@ Partial Public Class ItemGet
     ''' Backs the item form's photo, stock and price handling. Two helpers turn a photo upright, and
     ''' clicking the photo opens a zoom dialog. Leaving the carry-over stock or box field loads or
     ''' creates the item's row in the yearly ST09_ table and refreshes the shown stock total. The
-    ''' form fields xrq, xrs and xrt tie these handlers together, and each Leave keeps its
+    ''' form fields n품목코드, s이월연도 and cn품목DB tie these handlers together, and each Leave keeps its
     ''' adapter, builder and table in fields. Buttons open the branch and manufacturing dialogs with
     ''' the current item's values, and with devFASTENTER set to 1 the Enter key in the listed text
     ''' boxes is taken over, in TB소비가 filling the automatic sale prices.
@@ -76,7 +76,7 @@ Partial Public Class ItemGet
     End Sub
 
     ''' <summary>
-    ''' Opens ZoomImage modally. When xsy holds entries they are shown with xsz;
+    ''' Opens ZoomImage modally. When al사진목록 holds entries they are shown with n사진순번;
     ''' otherwise only the path in LB품목사진 is shown and used as the title.
     ''' </summary>
     Private Sub BT확대_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT확대.Click
@@ -99,8 +99,8 @@ Partial Public Class ItemGet
 
         Dim t As ZoomImage
 
-        If xsy.Count > 0 Then
-            t = New ZoomImage(xsy, xsz)
+        If al사진목록.Count > 0 Then
+            t = New ZoomImage(al사진목록, n사진순번)
             t.ShowDialog()
         Else
             t = New ZoomImage(fn)
@@ -118,14 +118,14 @@ Partial Public Class ItemGet
     Private Sub TB이월재고_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB이월재고.Leave
         If env.devFASTENTER <> 1 Then Exit Sub
         ' Only the year that equals TodayYY() can be edited here.
-        If xrs <> TodayYY() Then Exit Sub
+        If s이월연도 <> TodayYY() Then Exit Sub
         Dim xItems As New ArrayList
-        xItems.Add(xrq)
+        xItems.Add(n품목코드)
         ' JEGOCHECK gets a one-item list; a False result leaves the row and the text boxes
         ' untouched.
         If JEGOCHECK(xItems, Nothing) = False Then Exit Sub
-        _ST2 = New OleDbDataAdapter("SELECT * FROM ST09_" & xrs & " WHERE S084=?", xrt)
-        _ST2.SelectCommand.Parameters.AddWithValue("@S084", CStr(xrq))
+        _ST2 = New OleDbDataAdapter("SELECT * FROM ST09_" & s이월연도 & " WHERE S084=?", cn품목DB)
+        _ST2.SelectCommand.Parameters.AddWithValue("@S084", CStr(n품목코드))
         _ST20 = New OleDbCommandBuilder(_ST2)
         _DT2 = New DataTable
         _ST2.Fill(_DT2)
@@ -134,7 +134,7 @@ Partial Public Class ItemGet
         ' column from index 1 on is set to 0.
         If _DT2.Rows.Count = 0 Then
             Dim NewRow As DataRow = _DT2.NewRow
-            NewRow.Item("S084") = xrq
+            NewRow.Item("S084") = n품목코드
 
             For i As Integer = 1 To _DT2.Columns.Count - 1
                 NewRow.Item(i) = 0
@@ -146,7 +146,7 @@ Partial Public Class ItemGet
             .Item("S005") = drVAL(TB이월재고.Text, True)
             ' Current stock is the carry-over plus element 1 of the F본사재고 result, e.g. a
             ' carry-over of 10 and a returned 5 show 15.
-            TB현재고.Text = disp수량단가원본값(CDec(.Item("S005") + C본사재고.F본사재고(True, xrq, -1, False)(1)))
+            TB현재고.Text = disp수량단가원본값(CDec(.Item("S005") + C본사재고.F본사재고(True, n품목코드, -1, False)(1)))
             ' The typed text is formatted again so the box shows the same display form as TB현재고.
             TB이월재고.Text = disp수량단가원본값(CDec(drVAL(TB이월재고.Text, True)))
         End With
@@ -159,11 +159,11 @@ Partial Public Class ItemGet
     Private Sub TB이월박스_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB이월박스.Leave
         If env.devFASTENTER <> 1 Then Exit Sub
 
-        If xrs <> TodayYY() Then Exit Sub
+        If s이월연도 <> TodayYY() Then Exit Sub
         Dim xItems As New ArrayList
-        xItems.Add(xrq)
-        _ST3 = New OleDbDataAdapter("SELECT * FROM ST09_" & xrs & " WHERE S084=?", xrt)
-        _ST3.SelectCommand.Parameters.AddWithValue("@S084", CStr(xrq))
+        xItems.Add(n품목코드)
+        _ST3 = New OleDbDataAdapter("SELECT * FROM ST09_" & s이월연도 & " WHERE S084=?", cn품목DB)
+        _ST3.SelectCommand.Parameters.AddWithValue("@S084", CStr(n품목코드))
         _ST30 = New OleDbCommandBuilder(_ST3)
         _DT3 = New DataTable
         _ST3.Fill(_DT3)
@@ -174,7 +174,7 @@ Partial Public Class ItemGet
             Dim NewRow As DataRow = _DT3.NewRow
             NewRow.Item("S078") = 2
             NewRow.Item("S079") = 0
-            NewRow.Item("S084") = xrq
+            NewRow.Item("S084") = n품목코드
             NewRow.Item("S085") = 0
             _DT3.Rows.Add(NewRow)
         End If
@@ -183,7 +183,7 @@ Partial Public Class ItemGet
             .Item("S086") = drVAL(TB이월박스.Text, True)
             ' Box stock is S086 plus element 1 of F박스재고, formatted with xxPIC박스 rather than the
             ' quantity format used for stock.
-            TB박스재고.Text = TRA(CDec(.Item("S086") + C박스재고.F박스재고(True, xrq, -1)(1)), xxPIC박스)
+            TB박스재고.Text = TRA(CDec(.Item("S086") + C박스재고.F박스재고(True, n품목코드, -1)(1)), xxPIC박스)
             TB이월박스.Text = TRA(CDec(drVAL(TB이월박스.Text, True)), xxPIC박스)
         End With
     End Sub
@@ -216,11 +216,11 @@ Partial Public Class ItemGet
         BT제조처리.ForeColor = SystemColors.ControlText
 
         If BT제조처리.Enabled Then
-            ' Fill opens and closes this new connection on its own, so the form's xrt is not
+            ' Fill opens and closes this new connection on its own, so the form's cn품목DB is not
             ' used for the count.
             Dim conn As New OleDbConnection(ConnStr)
             Dim cmd As New OleDbDataAdapter("select count(*) from LG019 where LG826=?", conn)
-            cmd.SelectCommand.Parameters.AddWithValue("@LG826", CStr(xrq))
+            cmd.SelectCommand.Parameters.AddWithValue("@LG826", CStr(n품목코드))
             Dim d As New DataTable
             cmd.Fill(d)
             If d.Rows(0).Item(0) > 0 Then
@@ -237,12 +237,12 @@ Partial Public Class ItemGet
     Private Sub BT지점처리_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT지점처리.Click
         Cursor = Cursors.WaitCursor
         Dim FRM As New ITEMGT2
-        FRM.pWORK = xro
-        FRM.p품목코드 = xrq
+        FRM.pWORK = s작업구분
+        FRM.p품목코드 = n품목코드
         FRM.p대분류코드 = _대분류코드
         FRM.c품명 = TB품명.Text
         FRM.c규격 = TB규격.Text
-        FRM.pYY = xrs
+        FRM.pYY = s이월연도
         ' The stock passed on is parsed from the display text, so it reflects any edits made in
         ' TB이월재고.
         FRM.p본사재고 = CDec(drVAL(TB현재고.Text, True))
@@ -257,14 +257,14 @@ Partial Public Class ItemGet
         Cursor = Cursors.WaitCursor
 
         Dim FRM As New ITEMGT3
-        FRM.pWORK = xro
-        FRM.p품목코드 = xrq
+        FRM.pWORK = s작업구분
+        FRM.p품목코드 = n품목코드
         FRM.p대분류코드 = _대분류코드
         FRM.c품명 = TB품명.Text
         FRM.c규격 = TB규격.Text
         FRM.a대분류코드 = a대분류코드
         FRM.a대분류명 = a대분류명
-        FRM.pYY = xrs
+        FRM.pYY = s이월연도
         FRM.n입고가 = CDec(drVAL(TB입고가.Text, True))
 
         FRM.ShowDialog()
@@ -356,8 +356,8 @@ Partial Public Class ItemGet
                         ' Fills the 24 boxes in _자동단가TB from TB입고가 times the rate at the same
                         ' index; rate index 25 holds the digit setting.
                         For i As Integer = 1 To 24
-                            단가 = CDec(drVAL(TB입고가.Text, True) * drVAL(xta(i), True))
-                            자리수 = CInt(Int(drVAL(xta(25), True)))
+                            단가 = CDec(drVAL(TB입고가.Text, True) * drVAL(a자동계산식(i), True))
+                            자리수 = CInt(Int(drVAL(a자동계산식(25), True)))
                             Dim 끝처리 As String = cfgRead("자동단가계산", "", "")
                             ' For 올림 the setting's sign is flipped and it becomes a power of ten:
                             ' 1000 × 1.15 = 1150 with a setting of -2 gives 1150 / 100 = 11.5,
@@ -377,7 +377,7 @@ Partial Public Class ItemGet
                                 단가 = Int(단가)
                                 단가 = CDec(단가 * 10 ^ 자리수)
                             Else
-                                단가 = ROUND(단가, CInt(Int(drVAL(xta(25), True))))
+                                단가 = ROUND(단가, CInt(Int(drVAL(a자동계산식(25), True))))
                             End If
                             ' When 소비가자동계산제외 is 1, the target box named TB소비가 keeps its typed
                             ' value.
@@ -509,7 +509,7 @@ Partial Public Class ItemGet
 
         If env.devFASTENTER <> 1 Then Exit Sub
 
-        If xro = "추가" Then Exit Sub
+        If s작업구분 = "추가" Then Exit Sub
         ' 전전1상태 keeps the last text that was selected, so a second click on a box with the same
         ' text places the caret instead of selecting everything again.
         If 전전1상태 = sender.Text Then Exit Sub

@@ -2,12 +2,12 @@ Imports System.Data.OleDb
 Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Sets xrm to True only while xrn is True; when xrn is False the handler returns without
-    ''' touching xrm.
+    ''' Sets is수정됨 to True only while is로드완료 is True; when is로드완료 is False the handler returns without
+    ''' touching is수정됨.
     ''' </summary>
-    Private Sub xtn(ByVal a As Object, ByVal b As System.EventArgs)
-        If Not xrn Then Exit Sub
-        xrm = True
+    Private Sub 입력값_TextChanged(ByVal a As Object, ByVal b As System.EventArgs)
+        If Not is로드완료 Then Exit Sub
+        is수정됨 = True
 
 
     End Sub
@@ -41,14 +41,14 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' Removes the current item by creating a WS_ITEM form, giving it this item's xrq code and
+    ''' Removes the current item by creating a WS_ITEM form, giving it this item's n품목코드 code and
     ''' name, and calling its delete click handler directly without showing the form. The form is
     ''' disposed afterwards.
     ''' </summary>
     Private Sub 품목삭제()
         Dim frm신규자료에서수정 As New WS_ITEM
         frm신규자료에서수정.p추가취소 = True : frm신규자료에서수정.p외부호출작업 = True
-        frm신규자료에서수정.Now품목코드 = xrq
+        frm신규자료에서수정.Now품목코드 = n품목코드
         frm신규자료에서수정.Now품명 = tb품명.Text
         frm신규자료에서수정.bt삭제_Click(New Object, New System.EventArgs)
         frm신규자료에서수정.Dispose()
@@ -63,8 +63,8 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
         ' An empty or blank product name stops the save and puts focus back on the name box.
         If tb품명.Text.Trim = "" Then tb품명.Focus() : Exit Sub
         ' The duplicate check runs only when the name, spec or management code differs from the
-        ' loaded xss, xst or xsu values. Saving with these three unchanged skips the check.
-        If ((xss <> tb품명.Text) Or (xst <> tb규격.Text) Or (xsu <> tb관리코드.Text)) AndAlso ItemUT.F중복품목검사(xrq, tb품명.Text, tb규격.Text, tb관리코드.Text) = False Then Exit Sub
+        ' loaded s원품명, s원규격 or s원관리코드 values. Saving with these three unchanged skips the check.
+        If ((s원품명 <> tb품명.Text) Or (s원규격 <> tb규격.Text) Or (s원관리코드 <> tb관리코드.Text)) AndAlso ItemUT.F중복품목검사(n품목코드, tb품명.Text, tb규격.Text, tb관리코드.Text) = False Then Exit Sub
         If xtf = True Then MsgBox("", MsgBoxStyle.Information, "") : Exit Sub
 
         ' The carry-over stock, cost and boxes are written before the master row, through their
@@ -75,10 +75,10 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
         Dim dt원장 As DataTable, dr원장 As DataRow
 
         cnCOM.Open()
-        da = New OleDbDataAdapter("SELECT * FROM ITEM_CODE WHERE 품목코드=" & xrq, cnCOM)
+        da = New OleDbDataAdapter("SELECT * FROM ITEM_CODE WHERE 품목코드=" & n품목코드, cnCOM)
         cb = New OleDbCommandBuilder(da)
         dt원장 = New DataTable() : da.Fill(dt원장)
-        ' If no row matches xrq, a message is shown, yet the dialog still closes with OK at the
+        ' If no row matches n품목코드, a message is shown, yet the dialog still closes with OK at the
         ' end.
         If dt원장.Rows.Count = 0 Then
             MsgBox("해당품목의 원장을 찾을수 없습니다.", MsgBoxStyle.Critical)
@@ -112,9 +112,9 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
             dr원장("소비가") = util.drVAL(tb소비가.Text, True) : dr원장("출고C가") = util.drVAL(tb출고C가.Text, True) : dr원장("출고D가") = util.drVAL(tb출고D가.Text, True)
             dr원장("출고E가") = util.drVAL(tb출고E가.Text, True) : dr원장("출고F가") = util.drVAL(tb출고F가.Text, True) : dr원장("출고G가") = util.drVAL(tb출고G가.Text, True)
             dr원장("출고H가") = util.drVAL(tb출고H가.Text, True) : dr원장("출고I가") = util.drVAL(tb출고I가.Text, True) : dr원장("이미지") = util.drLEFT(lb품목사진.Text, 255)
-            ' The category index is mapped to the stored value through xsf. That value is also
+            ' The category index is mapped to the stored value through a대분류콤보코드. That value is also
             ' saved by util.cfg as the default for the next use.
-            dr원장("USE대분류") = xsf(cb대분류.SelectedIndex)
+            dr원장("USE대분류") = a대분류콤보코드(cb대분류.SelectedIndex)
 
             util.cfg(benv.XF품목_r대분류, dr원장("USE대분류"))
             dr원장("품목구분") = cb품목구분.SelectedIndex : dr원장("세무처리") = cb세무처리.SelectedIndex
@@ -126,8 +126,8 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
             Else
                 dr원장("부위") = util.ASPACE(xsx(cb부위코드.SelectedIndex)(0), 10) & util.ASPACE(tb부위.Text, 10) & xvl()
             End If
-            dr원장("분류") = xtd
-            If xro = "입고원장" Then dr원장("작성일자") = Format(config.x서버시계, "yyMMdd")
+            dr원장("분류") = n매입처
+            If s작업구분 = "입고원장" Then dr원장("작성일자") = Format(config.x서버시계, "yyMMdd")
             ' The colour is stored as the background and foreground in HTML form, separated by
             ' ";". For example, a white background with black text gives "White;Black".
             dr원장("색상") = ColorTranslator.ToHtml(tb색상지정.BackColor) & ";" & ColorTranslator.ToHtml(tb색상지정.ForeColor)
@@ -141,25 +141,25 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
 
                 Dim i As Integer, c As DataRow, col타입 As String
                 Dim 원 As String = ""
-                ' Builds the change log by comparing, column by column, the xrz snapshot row with
+                ' Builds the change log by comparing, column by column, the dt품목원본 snapshot row with
                 ' the row just written. Matching relies on both tables having the same column
                 ' order. Numeric columns are compared through NullToNum, so a null and 0 count as
                 ' equal. For example, if 입고가 went from 1000 to 1200, the log gains " <caption>-->
                 ' [1000]-->[1200".
-                For i = 0 To xrz.Columns.Count - 1
-                    c = xrz.Rows(0)
-                    col타입 = xrz.Columns(i).DataType.ToString.ToUpper
+                For i = 0 To dt품목원본.Columns.Count - 1
+                    c = dt품목원본.Rows(0)
+                    col타입 = dt품목원본.Columns(i).DataType.ToString.ToUpper
                     Select Case col타입
                         Case "SYSTEM.DECIMAL", "SYSTEM.INT32", "SYSTEM.DOUBLE"
                             If util.NullToNum(c(i)) <> util.NullToNum(dt원장.Rows(0)(i)) Then
                                 원 = 원 & " " & _
-                                    xrz.Columns(i).Caption & "--> [" & c(i).ToString & "]-->" & _
+                                    dt품목원본.Columns(i).Caption & "--> [" & c(i).ToString & "]-->" & _
                                             "[" & dt원장.Rows(0)(i).ToString
                             End If
                         Case Else
                             If c(i).ToString <> dt원장.Rows(0)(i).ToString Then
                                 원 = 원 & " " & _
-                                     xrz.Columns(i).Caption & "--> [" & c(i).ToString & "]-->" & _
+                                     dt품목원본.Columns(i).Caption & "--> [" & c(i).ToString & "]-->" & _
                                             "[" & dt원장.Rows(0)(i).ToString
                             End If
                     End Select
@@ -168,9 +168,9 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
                 Next
 
                 ' The log entry shows the old code, name, spec and management code alongside the
-                ' new ones, tagged with xro.
-                MainUt.F작업로그기록(cnCOM, xrq & "---" & xss & "-" & xst & "-" & xsu & "  " & _
-                     tb품명.Text & "-" & tb규격.Text & "-" & tb관리코드.Text, "# " & xro, False, "", 0, 원.Trim)
+                ' new ones, tagged with s작업구분.
+                MainUt.F작업로그기록(cnCOM, n품목코드 & "---" & s원품명 & "-" & s원규격 & "-" & s원관리코드 & "  " & _
+                     tb품명.Text & "-" & tb규격.Text & "-" & tb관리코드.Text, "# " & s작업구분, False, "", 0, 원.Trim)
             Catch ex As Exception
                 cnCOM.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Critical, Nothing)
@@ -180,55 +180,55 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
             config.xItem최근읽은코드 = 0
             Dim ss설정값 As String = ""
             ' Turns the selected indexes of the item type, tax and meat/liquor combos and the
-            ' remember checkbox into one settings text. That text is stored under the xsw key.
+            ' remember checkbox into one settings text. That text is stored under the s환경키 key.
             ss설정값 = _
             util.TRA(cb품목구분.SelectedIndex, "품목중1", "품목중2", -1, -1) & _
             util.TRA(cb세무처리.SelectedIndex, "세무처리1", "세무처리2", -1, -1)
             ss설정값 = ss설정값 & util.StrIF(ck선택사항기억.Checked, "율을 기억함", "율을 기억안함")
             ss설정값 = ss설정값 & util.TRA(cb쇠고기_돼지_주류.SelectedIndex, "쇠고기", "쇠고기2", -1, -1)
-            util.cfg(xsw, ss설정값)
+            util.cfg(s환경키, ss설정값)
         End If
         cnCOM.Close()
         DialogResult = Windows.Forms.DialogResult.OK : Me.Close()
     End Sub
 
     ''' <summary>
-    ''' Runs only after xsm is set. F이월재고저장 is called before xsb is reloaded, so the values typed for
+    ''' Runs only after xsm is set. F이월재고저장 is called before dt월별재고 is reloaded, so the values typed for
     ''' the previous year are saved to that year first, and only then is the newly chosen year read.
     ''' </summary>
     Private Sub up이월연도_ValueChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles up이월연도.ValueChanged
         If Not xsm Then Exit Sub
 
         Cursor.Current = Cursors.WaitCursor
-        xrs = util.cYY(up이월연도.Value)
+        s이월연도 = util.cYY(up이월연도.Value)
         F이월재고저장()
-        xsc = New OleDbDataAdapter("select * from 월별재고 where 년도='" & xrs & "' and 품목코드=" & xrq, xrt)
-        xrv = New OleDbCommandBuilder(xsc)
-        xsb = New DataTable() : xsc.Fill(xsb)
+        da월별재고 = New OleDbDataAdapter("select * from 월별재고 where 년도='" & s이월연도 & "' and 품목코드=" & n품목코드, cn품목DB)
+        xrv = New OleDbCommandBuilder(da월별재고)
+        dt월별재고 = New DataTable() : da월별재고.Fill(dt월별재고)
         ' If the chosen year has no row, a new row is made with the item code, 0 in every other
         ' column from index 1 on, and the chosen year. This row reaches the database only at the next F이월재고저장.
-        If xsb.Rows.Count = 0 Then
+        If dt월별재고.Rows.Count = 0 Then
             Dim dr이월 As DataRow, i As Integer
-            dr이월 = xsb.NewRow
-            dr이월("품목코드") = xrq
-            For i = 1 To xsb.Columns.Count - 1
+            dr이월 = dt월별재고.NewRow
+            dr이월("품목코드") = n품목코드
+            For i = 1 To dt월별재고.Columns.Count - 1
                 dr이월(i) = 0
             Next
-            dr이월("년도") = xrs
-            xsb.Rows.Add(dr이월)
+            dr이월("년도") = s이월연도
+            dt월별재고.Rows.Add(dr이월)
         End If
         ' When svFEA_EDIT is 2, the carry-over stock and boxes stay read-only whatever 입력허용여부 set.
         If config.svFEA_EDIT = 2 Then tb이월재고.ReadOnly = True : tb이월박스.ReadOnly = True
-        tb이월재고.Text = util.disp수량단가원본값(xsb.Rows(0)("재고"))
-        tb이월단가.Text = util.disp수량단가원본값(xsb.Rows(0)("단가"))
-        ' The box table is loaded only when cfgFJUNINP5 is 5. Otherwise xsd keeps its previous
+        tb이월재고.Text = util.disp수량단가원본값(dt월별재고.Rows(0)("재고"))
+        tb이월단가.Text = util.disp수량단가원본값(dt월별재고.Rows(0)("단가"))
+        ' The box table is loaded only when cfgFJUNINP5 is 5. Otherwise dt월별박스 keeps its previous
         ' value, and F이월재고저장 skips the boxes while it is Nothing.
         If config.cfgFJUNINP5 = 5 Then
-            xse = New OleDbDataAdapter("select * from 월별박스 where 년도='" & xrs & "' and 품목코드=" & xrq, xrt)
-            xrv = New OleDbCommandBuilder(xse)
-            xsd = New DataTable() : xse.Fill(xsd)
-            If xsd.Rows.Count > 0 Then
-                tb이월박스.Text = util.TRA(xsd.Rows(0)("박스"), config.xxPIC박스, "###,##0.##", -1, -1)
+            da월별박스 = New OleDbDataAdapter("select * from 월별박스 where 년도='" & s이월연도 & "' and 품목코드=" & n품목코드, cn품목DB)
+            xrv = New OleDbCommandBuilder(da월별박스)
+            dt월별박스 = New DataTable() : da월별박스.Fill(dt월별박스)
+            If dt월별박스.Rows.Count > 0 Then
+                tb이월박스.Text = util.TRA(dt월별박스.Rows(0)("박스"), config.xxPIC박스, "###,##0.##", -1, -1)
             Else
                 tb이월박스.Text = util.TRA(0, config.xxPIC박스, "###,##0.##", -1, -1)
             End If
@@ -236,21 +236,21 @@ Partial Public Class ItemGet : Inherits System.Windows.Forms.Form
         Cursor.Current = Cursors.Arrow
     End Sub
     ''' <summary>
-    ''' Copies the carry-over text boxes into the first row of xsb and xsd and pushes them through
+    ''' Copies the carry-over text boxes into the first row of dt월별재고 and dt월별박스 and pushes them through
     ''' their adapters. A table that is Nothing or empty is skipped.
     ''' </summary>
     Private Sub F이월재고저장()
-        If Not (xsb Is Nothing) Then
-            If xsb.Rows.Count > 0 Then
-                xsb.Rows(0)("재고") = util.drVAL(tb이월재고.Text, True)
-                xsb.Rows(0)("단가") = util.drVAL(tb이월단가.Text, True)
-                xsc.Update(xsb)
+        If Not (dt월별재고 Is Nothing) Then
+            If dt월별재고.Rows.Count > 0 Then
+                dt월별재고.Rows(0)("재고") = util.drVAL(tb이월재고.Text, True)
+                dt월별재고.Rows(0)("단가") = util.drVAL(tb이월단가.Text, True)
+                da월별재고.Update(dt월별재고)
             End If
         End If
-        If Not (xsd Is Nothing) Then
-            If xsd.Rows.Count > 0 Then
-                xsd.Rows(0)("박스") = util.drVAL(tb이월박스.Text, True)
-                xse.Update(xsd)
+        If Not (dt월별박스 Is Nothing) Then
+            If dt월별박스.Rows.Count > 0 Then
+                dt월별박스.Rows(0)("박스") = util.drVAL(tb이월박스.Text, True)
+                da월별박스.Update(dt월별박스)
             End If
         End If
     End Sub

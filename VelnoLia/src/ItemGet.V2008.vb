@@ -6,7 +6,7 @@ Partial Public Class ItemGet
     ''' Searched with ASCAN by the recent-search handler, and the matching index is used directly as
     ''' the cb대분류 index, so its order must follow cb대분류's items.
     ''' </summary>
-    Dim xsf() As Integer
+    Dim a대분류콤보코드() As Integer
     ''' <summary>
     ''' Box whose text the TextEdit dialog edits; it is written back only on OK.
     ''' </summary>
@@ -14,17 +14,17 @@ Partial Public Class ItemGet
     ''' <summary>
     ''' Supplier code from the last G_EDIT lookup, or 0 when nothing matched.
     ''' </summary>
-    Dim xtd As Integer
+    Dim n매입처 As Integer
     ''' <summary>
     ''' xte is passed to G_EDIT and is False for an Enter-key lookup. xtf is True while the supplier
     ''' text has been edited since the last lookup.
     ''' </summary>
     Dim xte As Boolean: Dim xtf As Boolean
     ''' <summary>
-    ''' xtg holds ten entries (indexes 0 to 9) shifted by 최근검색추가. xth and xti are parallel by index:
+    ''' al최근검색메뉴 holds ten entries (indexes 0 to 9) shifted by 최근검색추가. xth and xti are parallel by index:
     ''' label i shows the margin for price box i.
     ''' </summary>
-    Dim xtg As ArrayList: Dim xth() As Label: Dim xti() As TextBox
+    Dim al최근검색메뉴 As ArrayList: Dim xth() As Label: Dim xti() As TextBox
 
 #Region " Windows Form Designer generated code "
 
@@ -53,14 +53,14 @@ Partial Public Class ItemGet
         End If
     End Sub
     Private Sub bt매입처_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt매입처.Click
-        xtd = 0
-        ' The result is compared numerically in element 0. For example ("15","ABC") sets xtd to 15
+        n매입처 = 0
+        ' The result is compared numerically in element 0. For example ("15","ABC") sets n매입처 to 15
         ' and the text to ABC, while 0 or less clears both.
         Dim xxx() As String = G_EDIT(0, tb매입처.Text, False, xte, False, False)
         xte = True
         ' In this single-line If, both statements after Then and both after Else belong to their
         ' branch.
-        If xxx(0) > 0 Then xtd = xxx(0) : Me.tb매입처.Text = xxx(1) Else xtd = 0 : tb매입처.Text = ""
+        If xxx(0) > 0 Then n매입처 = xxx(0) : Me.tb매입처.Text = xxx(1) Else n매입처 = 0 : tb매입처.Text = ""
         ' The lookup has resolved the text, so the edited flag is cleared; TextChanged sets it
         ' again on the next edit.
         xtf = False
@@ -71,7 +71,7 @@ Partial Public Class ItemGet
 
     Private Sub cb쇠고기_돼지_주류_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb쇠고기_돼지_주류.SelectedIndexChanged
         ' Indexes 1 to 5 pick a specific list. 0, -1 and any other index fall to xut.
-        If Not xrn Then Exit Sub
+        If Not is로드완료 Then Exit Sub
         Select Case cb쇠고기_돼지_주류.SelectedIndex
             Case 1 : xuy() '식육            '
             Case 2 : xuu() '식육          '
@@ -108,10 +108,10 @@ Partial Public Class ItemGet
     Private Sub 최근검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles ctm최근검색1.Click, ctm최근검색2.Click, ctm최근검색3.Click, ctm최근검색4.Click, ctm최근검색5.Click, _
             ctm최근검색6.Click, ctm최근검색7.Click, ctm최근검색8.Click, ctm최근검색9.Click, ctm최근검색10.Click
-        ' The clicked item's text is read as a number and located in xsf. A result of -1 means no
+        ' The clicked item's text is read as a number and located in a대분류콤보코드. A result of -1 means no
         ' match, and then nothing changes.
         Dim nnNO As Integer = drVAL(sender.Text, True)
-        Dim id_ As Integer = ASCAN(xsf, nnNO)
+        Dim id_ As Integer = ASCAN(a대분류콤보코드, nnNO)
         If id_ > -1 Then cb대분류.SelectedIndex = id_ : tb품명.Focus()
     End Sub
 
@@ -152,13 +152,13 @@ Partial Public Class ItemGet
         ' Shifts entries down by one from the bottom up, so entry 9 is dropped and entry 0 is
         ' copied into 1 before being replaced.
         For xxx = 9 To 1 Step -1
-            xtg(xxx).Text = xtg(xxx - 1).Text
+            al최근검색메뉴(xxx).Text = al최근검색메뉴(xxx - 1).Text
         Next
         ctm최근검색1.Text = 검색어
         저장값 = ""
         ' All ten texts are joined in order and saved as one value through cfg.
         For xxx = 0 To 9
-            저장값 &= xtg(xxx).Text & ""
+            저장값 &= al최근검색메뉴(xxx).Text & ""
         Next
         cfg("", 저장값)
     End Sub
@@ -207,11 +207,11 @@ Partial Public Class ItemGet
         Try
         ' The delete is keyed on the previously shown code and runs only when that code is
         ' positive.
-        If nnCurxrq > 0 Then cmMain.CommandText = "DELETE FROM TB_품목포함구성 WHERE 내부코드=" & xrq & " AND 구성품목=" & nnCurxrq : cmMain.ExecuteNonQuery()
+        If nnCurxrq > 0 Then cmMain.CommandText = "DELETE FROM TB_품목포함구성 WHERE 내부코드=" & n품목코드 & " AND 구성품목=" & nnCurxrq : cmMain.ExecuteNonQuery()
         If nnNewxrq > 0 Then
-            ' The new row pairs xrq with the newly chosen code and is inserted only when that code
+            ' The new row pairs n품목코드 with the newly chosen code and is inserted only when that code
             ' is positive.
-            cmMain.CommandText = "INSERT INTO TB_품목포함구성 (내부코드, 구성품목) VALUES (" & xrq & "," & nnNewxrq & ")"
+            cmMain.CommandText = "INSERT INTO TB_품목포함구성 (내부코드, 구성품목) VALUES (" & n품목코드 & "," & nnNewxrq & ")"
             cmMain.ExecuteNonQuery()
         End If
         Finally
@@ -338,8 +338,8 @@ Partial Public Class ItemGet
         If System.IO.File.Exists(config.XDIR & "\업로드완료_tm클라우드체커.zd") Then
             tm클라우드체커.Enabled = False
             ' A finished upload clears the photo list, the picture, the counter and the navigation
-            ' buttons, and resets xsz, ready for new uploads.
-            lb품목사진.Text = "" : pb품목사진.Image = Nothing : lb사진갯수.Text = "" : lb사진갯수.Visible = False : bt이전.Visible = False : bt다음.Visible = False : xsz = 0
+            ' buttons, and resets n사진순번, ready for new uploads.
+            lb품목사진.Text = "" : pb품목사진.Image = Nothing : lb사진갯수.Text = "" : lb사진갯수.Visible = False : bt이전.Visible = False : bt다음.Visible = False : n사진순번 = 0
         End If
     End Sub
 
