@@ -7,34 +7,34 @@ Partial Public Class HABGE
         ' The report is built only when this permission check passes; otherwise the method returns
         ' without showing anything.
         If SParc.Main.ProCode.IsAllow(9528) = False Then Exit Sub
-        ' The new print form is kept in the vsn field, and every later step of this method fills
+        ' The new print form is kept in the frm인쇄 field, and every later step of this method fills
         ' its sheet, so it must exist before any cell is written.
-        vsn = New frmPRINT
+        frm인쇄 = New frmPRINT
 
-        vsn.Text = Me.Text & SParc.Main.ProCode.FncCode(1786330)
-        vsn.Title = Me.Text
-        vsn.c환경폭디폴트 = SParc.Main.ProCode.FncCode(1786344)
-        vsn.c환경폰트디폴트 = SParc.Main.ProCode.FncCode(1786390)
+        frm인쇄.Text = Me.Text & SParc.Main.ProCode.FncCode(1786330)
+        frm인쇄.Title = Me.Text
+        frm인쇄.c환경폭디폴트 = SParc.Main.ProCode.FncCode(1786344)
+        frm인쇄.c환경폰트디폴트 = SParc.Main.ProCode.FncCode(1786390)
         ' Six column definitions. Each row has a column key, the number picture config.xxPICGUM or
-        ' an empty string, and a third string. The keys later resolved by vsn.pos must appear in
+        ' an empty string, and a third string. The keys later resolved by frm인쇄.pos must appear in
         ' this list.
-        vsn.spFIELD = _
+        frm인쇄.spFIELD = _
             {{SParc.Main.ProCode.FncCode(1786440), "", ""}, _
                                      {SParc.Main.ProCode.FncCode(1786448), config.xxPICGUM, SParc.Main.ProCode.FncCode(1786460)}, _
                                      {SParc.Main.ProCode.FncCode(1786470), config.xxPICGUM, SParc.Main.ProCode.FncCode(1786482)}, _
                                      {SParc.Main.ProCode.FncCode(1786492), "", ""}, _
                                      {SParc.Main.ProCode.FncCode(1786506), config.xxPICGUM, SParc.Main.ProCode.FncCode(1786518)}, _
                                      {SParc.Main.ProCode.FncCode(1786528), config.xxPICGUM, SParc.Main.ProCode.FncCode(1786540)}}
-        vsn.spEXTEND = New String(-1, -1) {}
+        frm인쇄.spEXTEND = New String(-1, -1) {}
         ' All columns are right-aligned first, so the next two lines only need to center the two
         ' columns found by name.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        vsn.fpS.Columns(vsn.pos(SParc.Main.ProCode.FncCode(1786550), True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        vsn.fpS.Columns(vsn.pos(SParc.Main.ProCode.FncCode(1786558), True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        frm인쇄.fpS.Columns(frm인쇄.pos(SParc.Main.ProCode.FncCode(1786550), True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        frm인쇄.fpS.Columns(frm인쇄.pos(SParc.Main.ProCode.FncCode(1786558), True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         ' Every column becomes a text cell, so the strings formatted by TRG are shown exactly as
         ' built.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
-        fpUTIL.fp속성복사(vsn.fpS, myfps3, False)
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
+        fpUTIL.fp속성복사(frm인쇄.fpS, myfps3, False)
 
         '마감여부 체크
         If config.svFACC_JEGO = 1 Then
@@ -47,15 +47,15 @@ Partial Public Class HABGE
             If ofrm.DialogResult <> DialogResult.OK Then ofrm.Dispose() : Exit Sub Else ofrm.Dispose()
         End If
 
-        ' A second check for vsd. If it returns False, the report stops before any data is read.
-        If MainUt.MISUCHECK(SParc.Main.ProCode.FncCode(1786572), vsd, Nothing) = False Then Exit Sub
+        ' A second check for s당기시작월. If it returns False, the report stops before any data is read.
+        If MainUt.MISUCHECK(SParc.Main.ProCode.FncCode(1786572), s당기시작월, Nothing) = False Then Exit Sub
 
         Dim IO0 As Integer = config.GURARR.GetUpperBound(0)
         ' Y0 has one row per group in config.GURARR. Columns 1 and 2 hold the two accumulated
         ' sides, and column 3 holds the balance derived from them.
         Dim Y0(IO0, 3) As Decimal
         Dim a월시작 As String = vsc & SParc.Main.ProCode.FncCode(1786586) & STRZERO(LASTDAY(CTOD(YEAR4(vsc & SParc.Main.ProCode.FncCode(1786592)))), 2)
-        vsn.SubTitle = {YEAR4(a월시작) & SParc.Main.ProCode.FncCode(1786602)}
+        frm인쇄.SubTitle = {YEAR4(a월시작) & SParc.Main.ProCode.FncCode(1786602)}
 
         ' dXX10 is filled only by the first-in-first-out dialog in mode 3, and only its column 2
         ' is read later. Rows 0 to 5 line up with Y0 rows 40 to 45.
@@ -133,9 +133,9 @@ Partial Public Class HABGE
         전환표(19, 5) = SParc.Main.ProCode.FncCode(1787638)
         '월수 구하기
         Dim IM As Integer, ar, aaa As String
-        ' IM is the month number taken from vsd. The reader loop adds monthly columns 1 through
+        ' IM is the month number taken from s당기시작월. The reader loop adds monthly columns 1 through
         ' IM, so for month 3 it adds the columns suffixed 01, 02 and 03.
-        IM = MONTH(CTOD(YEAR4(vsd & SParc.Main.ProCode.FncCode(1787644))))
+        IM = MONTH(CTOD(YEAR4(s당기시작월 & SParc.Main.ProCode.FncCode(1787644))))
 
         Dim cnn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         ' The connection stays open through the optional first-in-first-out dialog and the reader
@@ -158,31 +158,31 @@ Partial Public Class HABGE
         End If
         '처리
 
-        vrv = cnn.CreateCommand
-        ' The query text embeds the first two characters of vsd.
-        vrv.CommandText = SParc.Main.ProCode.FncCode(1787674) & drLEFT(vsd, 2) & SParc.Main.ProCode.FncCode(1787712)
-        vrx = vrv.ExecuteReader
+        cmd회계 = cnn.CreateCommand
+        ' The query text embeds the first two characters of s당기시작월.
+        cmd회계.CommandText = SParc.Main.ProCode.FncCode(1787674) & drLEFT(s당기시작월, 2) & SParc.Main.ProCode.FncCode(1787712)
+        rd회계 = cmd회계.ExecuteReader
 
-        Do While vrx.Read
+        Do While rd회계.Read
             ' The group index comes from the row itself and is used directly as a Y0 row, so it
             ' must lie between 0 and the upper bound of config.GURARR.
-            IO1 = vrx.Item(SParc.Main.ProCode.FncCode(1787746))
+            IO1 = rd회계.Item(SParc.Main.ProCode.FncCode(1787746))
             If config.svFACC_JEGO = 1 And (IO1 >= 40 And IO1 <= 44) Then GoTo ato1 '결산잔액제에서는 찍지 않아야 된다, 엄밀히는 찍혀도 제로이나 행이 생겨 지저분하다
 
             ' The opening amount goes to column 1 or column 2 depending on the group test. The
             ' same test decides the sign of the balance below.
             If SUBS(config.GURARR(IO1), 1, 1) = SParc.Main.ProCode.FncCode(1787758) And GURSTR_Int_Str(IO1, 1, SParc.Main.ProCode.FncCode(1787764)) <> SParc.Main.ProCode.FncCode(1787770) Then
-                Y0(IO1, 1) = vrx.Item(SParc.Main.ProCode.FncCode(1787776))
+                Y0(IO1, 1) = rd회계.Item(SParc.Main.ProCode.FncCode(1787776))
             Else
-                Y0(IO1, 2) = vrx.Item(SParc.Main.ProCode.FncCode(1787790))
+                Y0(IO1, 2) = rd회계.Item(SParc.Main.ProCode.FncCode(1787790))
             End If
 
             ' The monthly columns are named by a fixed prefix plus the two-digit month.
             For i = 1 To IM
                 ar = SParc.Main.ProCode.FncCode(1787804) & STRZERO(i, 2)
                 aaa = SParc.Main.ProCode.FncCode(1787810) & STRZERO(i, 2)
-                Y0(IO1, 1) += vrx.Item(ar)
-                Y0(IO1, 2) += vrx.Item(aaa)
+                Y0(IO1, 1) += rd회계.Item(ar)
+                Y0(IO1, 2) += rd회계.Item(aaa)
             Next
 
             If SUBS(config.GURARR(IO1), 1, 1) = SParc.Main.ProCode.FncCode(1787816) And GURSTR_Int_Str(IO1, 1, SParc.Main.ProCode.FncCode(1787822)) <> SParc.Main.ProCode.FncCode(1787828) Then
@@ -204,7 +204,7 @@ ato1:
             End If
         Loop
         Finally
-            If vrx IsNot Nothing Then vrx.Close()
+            If rd회계 IsNot Nothing Then rd회계.Close()
             cnn.Close()
         End Try
 
@@ -273,15 +273,15 @@ ato1:
             If drLEFT(a_str, 1) = SParc.Main.ProCode.FncCode(1787888) Then
                 For i = 1 To 전환표.GetUpperBound(0)
                     If a_str = 전환표(i, 5) Then
-                        vsn.fpS.Cells(lay, vsn.pos(SParc.Main.ProCode.FncCode(1787894), True)).Text = 전환표(i, 2)
-                        vsn.fpS.Cells(lay, vsn.pos(SParc.Main.ProCode.FncCode(1787902), True)).Text = TRG(전환표(i, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1787914))
+                        frm인쇄.fpS.Cells(lay, frm인쇄.pos(SParc.Main.ProCode.FncCode(1787894), True)).Text = 전환표(i, 2)
+                        frm인쇄.fpS.Cells(lay, frm인쇄.pos(SParc.Main.ProCode.FncCode(1787902), True)).Text = TRG(전환표(i, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1787914))
                         lay += 1
                     End If
                 Next
                 If Y0(GURARR_IDX, 1) <> 0 Or Y0(GURARR_IDX, 2) <> 0 Or Y0(GURARR_IDX, 3) <> 0 Then
-                    vsn.fpS.Cells(lay, vsn.pos(SParc.Main.ProCode.FncCode(1787920), True)).Text = GURSTR_Full(GURARR_IDX)
-                    vsn.fpS.Cells(lay, vsn.pos(SParc.Main.ProCode.FncCode(1787928), True)).Text = TRG(Y0(GURARR_IDX, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1787940))
-                    vsn.fpS.Cells(lay, vsn.pos(SParc.Main.ProCode.FncCode(1787946), True)).Text = TRG(Y0(GURARR_IDX, 2), config.xxPICGUM, SParc.Main.ProCode.FncCode(1787958))
+                    frm인쇄.fpS.Cells(lay, frm인쇄.pos(SParc.Main.ProCode.FncCode(1787920), True)).Text = GURSTR_Full(GURARR_IDX)
+                    frm인쇄.fpS.Cells(lay, frm인쇄.pos(SParc.Main.ProCode.FncCode(1787928), True)).Text = TRG(Y0(GURARR_IDX, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1787940))
+                    frm인쇄.fpS.Cells(lay, frm인쇄.pos(SParc.Main.ProCode.FncCode(1787946), True)).Text = TRG(Y0(GURARR_IDX, 2), config.xxPICGUM, SParc.Main.ProCode.FncCode(1787958))
                     lay += 1
                 End If
             End If
@@ -295,26 +295,26 @@ ato1:
             If drLEFT(a_str, 1) = SParc.Main.ProCode.FncCode(1787964) OrElse drLEFT(a_str, 1) = SParc.Main.ProCode.FncCode(1787970) Then
                 For i = 1 To 전환표.GetUpperBound(0)
                     If a_str = 전환표(i, 5) Then
-                        vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1787976), True)).Text = 전환표(i, 2)
-                        vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1787990), True)).Text = TRG(전환표(i, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788002))
+                        frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1787976), True)).Text = 전환표(i, 2)
+                        frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1787990), True)).Text = TRG(전환표(i, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788002))
                         col += 1
                     End If
                 Next
                 If Y0(GURARR_IDX, 1) <> 0 Or Y0(GURARR_IDX, 2) <> 0 Or Y0(GURARR_IDX, 3) <> 0 Then
-                    vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1788008), True)).Text = GURSTR_Full(GURARR_IDX)
-                    vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1788022), True)).Text = TRG(Y0(GURARR_IDX, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788034))
-                    vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1788040), True)).Text = TRG(Y0(GURARR_IDX, 2), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788052))
+                    frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788008), True)).Text = GURSTR_Full(GURARR_IDX)
+                    frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788022), True)).Text = TRG(Y0(GURARR_IDX, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788034))
+                    frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788040), True)).Text = TRG(Y0(GURARR_IDX, 2), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788052))
                     col += 1
                 End If
                 '반열처리제품
                 If a_str = SParc.Main.ProCode.FncCode(1788058) Then
-                    vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1788070), True)).Text = 전환표(12, 2)
-                    vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1788084), True)).Text = TRG(전환표(12, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788096))
+                    frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788070), True)).Text = 전환표(12, 2)
+                    frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788084), True)).Text = TRG(전환표(12, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788096))
                     col += 1
                 End If
                 If a_str = SParc.Main.ProCode.FncCode(1788102) Then
-                    vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1788114), True)).Text = 전환표(18, 2)
-                    vsn.fpS.Cells(col, vsn.pos(SParc.Main.ProCode.FncCode(1788128), True)).Text = TRG(전환표(18, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788140))
+                    frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788114), True)).Text = 전환표(18, 2)
+                    frm인쇄.fpS.Cells(col, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788128), True)).Text = TRG(전환표(18, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788140))
                     col += 1
                 End If
             End If
@@ -326,39 +326,39 @@ ato1:
         Else
             i = col
         End If
-        vsn.fpS.RowCount = i
-        vsn.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount = i
+        frm인쇄.fpS.RowCount += 1
 
         '합계
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos(SParc.Main.ProCode.FncCode(1788146), True)).Text = SParc.Main.ProCode.FncCode(1788160)
-        vsn.fpS.Cells(vsm, vsn.pos(SParc.Main.ProCode.FncCode(1788174), True)).Text = TRG(마이너스총액3, config.xxPICGUM, SParc.Main.ProCode.FncCode(1788186))
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788146), True)).Text = SParc.Main.ProCode.FncCode(1788160)
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788174), True)).Text = TRG(마이너스총액3, config.xxPICGUM, SParc.Main.ProCode.FncCode(1788186))
         ' A further row is added for the grand totals, with a top border separating it from the
         ' body.
-        vsn.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
 
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
 
         ' Entry 9's total is shown unchanged.
-        vsn.fpS.Cells(vsm, vsn.pos(SParc.Main.ProCode.FncCode(1788192), True)).Text = 전환표(9, 2)
-        vsn.fpS.Cells(vsm, vsn.pos(SParc.Main.ProCode.FncCode(1788200), True)).Text = TRG(전환표(9, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788212))
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788192), True)).Text = 전환표(9, 2)
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788200), True)).Text = TRG(전환표(9, 1), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788212))
 
-        vsn.fpS.Cells(vsm, vsn.pos(SParc.Main.ProCode.FncCode(1788218), True)).Text = 전환표(19, 2)
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788218), True)).Text = 전환표(19, 2)
         ' Entry 19's total is adjusted by the same difference shown on the totals row above.
-        vsn.fpS.Cells(vsm, vsn.pos(SParc.Main.ProCode.FncCode(1788232), True)).Text = TRG((전환표(19, 1) + 마이너스총액3), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788244))
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(SParc.Main.ProCode.FncCode(1788232), True)).Text = TRG((전환표(19, 1) + 마이너스총액3), config.xxPICGUM, SParc.Main.ProCode.FncCode(1788244))
 
         Me.Cursor = Cursors.Arrow
 
         '폼 호출 방식
         If cfg숫자(SParc.Main.ProCode.FncCode(1788250), SParc.Main.ProCode.FncCode(1788266), "") = 0 Then
-            vsn.MdiParent = config.n메인폼
+            frm인쇄.MdiParent = config.n메인폼
         End If
 
         ' Registers the print form in config.al독립폼, paired with an empty string.
-        config.al독립폼.Add(New Object() {vsn, ""})
+        config.al독립폼.Add(New Object() {frm인쇄, ""})
         ' Show returns immediately, so this method ends while the preview stays open.
-        vsn.Show()
+        frm인쇄.Show()
 
     End Sub
 

@@ -53,46 +53,46 @@ Partial Public Class HABGE
 
         ' The print form is created before any check below can return early. It is registered in
         ' config.al독립폼 only just before it is shown.
-        vsn = New frmPRINT
+        frm인쇄 = New frmPRINT
 
-        vsn.Text = Me.Text
-        vsn.Title = Me.Text
+        frm인쇄.Text = Me.Text
+        frm인쇄.Title = Me.Text
 
-        vsn.c환경폭디폴트 = "8;1;1;7;12;12;12;12"
-        vsn.c환경폰트디폴트 = "HY신명조,HY신명조,HY신명조,HY신명조,HY신명조,HY신명조,HY신명조,HY신명조"
+        frm인쇄.c환경폭디폴트 = "8;1;1;7;12;12;12;12"
+        frm인쇄.c환경폰트디폴트 = "HY신명조,HY신명조,HY신명조,HY신명조,HY신명조,HY신명조,HY신명조,HY신명조"
 
-        ' Each spFIELD row holds a key, a picture format and a header text. vsn.pos looks columns
+        ' Each spFIELD row holds a key, a picture format and a header text. frm인쇄.pos looks columns
         ' up by these keys, and only D0 and D3 receive values in this method.
-        vsn.spFIELD = New String(,) {{"사업명", "", ""},
+        frm인쇄.spFIELD = New String(,) {{"사업명", "", ""},
         {"D0", config.xxPICGUM, "전월미집행액"},
         {"D1", config.xxPICGUM, "전년대비증감"},
         {"D2", config.xxPICGUM, "당월예산액"},
     {"D3", config.xxPICGUM, "당월집행액"}}
-        vsn.spEXTEND = New String(-1, -1) {}
+        frm인쇄.spEXTEND = New String(-1, -1) {}
 
         ' Every column is right-aligned first, and then the 사업명 column alone is switched to left
         ' alignment. This order matters, because the range assignment would otherwise overwrite
         ' the single-column setting.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        vsn.fpS.Columns(vsn.pos("사업명", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        frm인쇄.fpS.Columns(frm인쇄.pos("사업명", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
 
         ' A text cell type makes the spreadsheet show exactly the strings TRG produces, rather
         ' than reformatting them as numbers.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
 
-        fpUTIL.fp속성복사(vsn.fpS, Me.myfps2, False) '출력할곳에 속성을 복사해주고
+        fpUTIL.fp속성복사(frm인쇄.fpS, Me.myfps2, False) '출력할곳에 속성을 복사해주고
 
-        ' The string is built by appending "01" and the two-digit value of LASTDAY to vse. Its
+        ' The string is built by appending "01" and the two-digit value of LASTDAY to s당기종료월. Its
         ' year is then used in the subtitle and the D0 header.
-        strDATE_FR = vse & "01" & STRZERO(LASTDAY(CTOD(YEAR4(vse & "-12-01"))), 2)
+        strDATE_FR = s당기종료월 & "01" & STRZERO(LASTDAY(CTOD(YEAR4(s당기종료월 & "-12-01"))), 2)
 
-        strDATE20 = vsg & "01" & STRZERO(LASTDAY(CTOD(YEAR4(vsg & "-02-01"))), 2)
-        vsn.SubTitle = New String() {YEAR4(vsd) & "년" & YEAR4(strDATE_FR), YEAR4(vsf) & "년" & YEAR4(strDATE20)}
+        strDATE20 = s전기종료월 & "01" & STRZERO(LASTDAY(CTOD(YEAR4(s전기종료월 & "-02-01"))), 2)
+        frm인쇄.SubTitle = New String() {YEAR4(s당기시작월) & "년" & YEAR4(strDATE_FR), YEAR4(s전기시작월) & "년" & YEAR4(strDATE20)}
 
-        ' The D0 header covers the base period (vsd to vse), and the D3 header covers the
-        ' comparison period (vsf to vsg).
-        vsn.fpS.ColumnHeader.Cells(0, vsn.pos("D0", True)).Text = YEAR4(vsd) & "년" & "1월~" & YEAR4(strDATE_FR) & "년" & "1월"
-        vsn.fpS.ColumnHeader.Cells(0, vsn.pos("D3", True)).Text = YEAR4(vsf) & "년" & "1월~" & YEAR4(strDATE20) & "년" & "1월"
+        ' The D0 header covers the base period (s당기시작월 to s당기종료월), and the D3 header covers the
+        ' comparison period (s전기시작월 to s전기종료월).
+        frm인쇄.fpS.ColumnHeader.Cells(0, frm인쇄.pos("D0", True)).Text = YEAR4(s당기시작월) & "년" & "1월~" & YEAR4(strDATE_FR) & "년" & "1월"
+        frm인쇄.fpS.ColumnHeader.Cells(0, frm인쇄.pos("D3", True)).Text = YEAR4(s전기시작월) & "년" & "1월~" & YEAR4(strDATE20) & "년" & "1월"
 
         ' The upper bound of GURARR sets the account range for DkSum. The first query filters on
         ' [계정]<=x계정최대인덱스 so that account numbers stay inside it, and index 398 is read later, so
@@ -104,26 +104,26 @@ Partial Public Class HABGE
 
         ' Both period-end values must pass MISUCHECK, or the report stops before any database
         ' work.
-        If MainUt.MISUCHECK("LormeLia", vse, Nothing) = False Then Return
-        If MainUt.MISUCHECK("LormeLia", vsg, Nothing) = False Then Return
+        If MainUt.MISUCHECK("LormeLia", s당기종료월, Nothing) = False Then Return
+        If MainUt.MISUCHECK("LormeLia", s전기종료월, Nothing) = False Then Return
 
 
-        ' nMONTH_START and nMONTH_END are derived from vsd and vse. They bound the month columns
+        ' nMONTH_START and nMONTH_END are derived from s당기시작월 and s당기종료월. They bound the month columns
         ' summed for the base period.
-        nMONTH_START = MONTH(CTOD(YEAR4(vsd & "-01-01")))
-        nMONTH_END = MONTH(CTOD(YEAR4(vse & "-01-01")))
+        nMONTH_START = MONTH(CTOD(YEAR4(s당기시작월 & "-01-01")))
+        nMONTH_END = MONTH(CTOD(YEAR4(s당기종료월 & "-01-01")))
 
         ConnDb = New OleDb.OleDbConnection(ConnStr)
         ConnDb.Open()
         Try
         rs = ConnDb.CreateCommand
 
-        ' The table name is built from the first two characters of vsd, so each base period reads
+        ' The table name is built from the first two characters of s당기시작월, so each base period reads
         ' its own 지출기안 table.
         rs.CommandText = " " & vbNewLine _
                 & "  SELECT *  " & vbNewLine _
                 & "    FROM " & vbNewLine _
-                & "            [지출기안." & drLEFT(vsd, 2) & "]" & vbNewLine _
+                & "            [지출기안." & drLEFT(s당기시작월, 2) & "]" & vbNewLine _
                 & "  WHERE   [계정]<=" & x계정최대인덱스
 
         rd = rs.ExecuteReader
@@ -156,7 +156,7 @@ Partial Public Class HABGE
         i = 0
         rs.CommandText = " " & vbNewLine _
                 & "SELECT *" & vbNewLine _
-                & "FROM [지출기안." & drLEFT(vsd, 2) & "]"
+                & "FROM [지출기안." & drLEFT(s당기시작월, 2) & "]"
 
 
         rd = rs.ExecuteReader
@@ -182,7 +182,7 @@ Partial Public Class HABGE
             End If
             ' nACCOUNT_START is reused here to hold a month number. If that month is 4, k runs 1
             ' to 3, so column 1 adds only the months before the period start.
-            nACCOUNT_START = MONTH(CTOD(YEAR4(vsd & "-01-01")))
+            nACCOUNT_START = MONTH(CTOD(YEAR4(s당기시작월 & "-01-01")))
 
             For k = 1 To nACCOUNT_START - 1
                 strDATEA = "[" & STRZERO(k, 2)
@@ -193,7 +193,7 @@ Partial Public Class HABGE
 
             ' Column 2 runs from month 1 through the end month inclusive. For an end month of 6, k
             ' runs 1 to 6.
-            nACCOUNT_END = MONTH(CTOD(YEAR4(vse & "-01-01")))
+            nACCOUNT_END = MONTH(CTOD(YEAR4(s당기종료월 & "-01-01")))
 
             For k = 1 To nACCOUNT_END
                 strDATEA = "[" & STRZERO(k, 2)
@@ -207,7 +207,7 @@ Partial Public Class HABGE
         ' When both periods are identical, the comparison figures are copied from the base figures
         ' instead of being queried again. Only DkSum accounts from 341 up to x계정최대인덱스 get column 2
         ' this way, so lower accounts keep zero in that column.
-        If vsd = vsf And vse = vsg Then
+        If s당기시작월 = s전기시작월 And s당기종료월 = s전기종료월 Then
             For i = 341 To x계정최대인덱스
                 DkSum(i, 2) = DkSum(i, 1)
             Next i
@@ -220,18 +220,18 @@ Partial Public Class HABGE
             DhCHA_TOTAL = DhORG_TOTAL
 
         Else
-            ' The month bounds are recomputed from vsf and vsg, overwriting the base-period
+            ' The month bounds are recomputed from s전기시작월 and s전기종료월, overwriting the base-period
             ' values, which are no longer needed.
-            nMONTH_START = MONTH(CTOD(YEAR4(vsf & "-01-01")))
-            nMONTH_END = MONTH(CTOD(YEAR4(vsg & "-01-01")))
+            nMONTH_START = MONTH(CTOD(YEAR4(s전기시작월 & "-01-01")))
+            nMONTH_END = MONTH(CTOD(YEAR4(s전기종료월 & "-01-01")))
 
 
-            ' This query mirrors the base query, but it reads the table chosen by vsf and fills
+            ' This query mirrors the base query, but it reads the table chosen by s전기시작월 and fills
             ' column 2 of DkSum.
             rs.CommandText = " " & vbNewLine _
                       & "  SELECT *  " & vbNewLine _
                       & "    FROM " & vbNewLine _
-                      & "            [지출기안." & drLEFT(vsf, 2) & "]" & vbNewLine _
+                      & "            [지출기안." & drLEFT(s전기시작월, 2) & "]" & vbNewLine _
                       & "  WHERE   [계정]<=" & x계정최대인덱스
 
             rd = rs.ExecuteReader
@@ -263,7 +263,7 @@ Partial Public Class HABGE
 
             rs.CommandText = " " & vbNewLine _
                     & "SELECT *" & vbNewLine _
-                    & "FROM [지출기안." & drLEFT(vsf, 2) & "]"
+                    & "FROM [지출기안." & drLEFT(s전기시작월, 2) & "]"
 
             rd = rs.ExecuteReader
             Do Until rd.Read = False
@@ -287,7 +287,7 @@ Partial Public Class HABGE
 
                     Next
                 End If
-                nACCOUNT_START = MONTH(CTOD(YEAR4(vsf & "-01-01")))
+                nACCOUNT_START = MONTH(CTOD(YEAR4(s전기시작월 & "-01-01")))
 
                 For k = 1 To nACCOUNT_START - 1
                     strDATEA = "[" & STRZERO(k, 2)
@@ -296,7 +296,7 @@ Partial Public Class HABGE
                     DwkSum(i, 1) = DwkSum(i, 1) - rd.Item(strDATEB)
 
                 Next
-                nACCOUNT_END = MONTH(CTOD(YEAR4(vsg & "-01-01")))
+                nACCOUNT_END = MONTH(CTOD(YEAR4(s전기종료월 & "-01-01")))
 
                 For k = 1 To nACCOUNT_END
                     strDATEA = "[" & STRZERO(k, 2)
@@ -331,76 +331,76 @@ Partial Public Class HABGE
 
         ' Clearing the rows starts the sheet empty. Each block below grows RowCount by one and
         ' writes to the new last row.
-        vsn.fpS.RowCount = 0
+        frm인쇄.fpS.RowCount = 0
 
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
         ' The first summary row shows the combined base and comparison grand totals,
         ' DWR456SUM_TOTAL and IR456SUM_TOTAL.
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "총계" & "("
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DWR456SUM_TOTAL, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(IR456SUM_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "총계" & "("
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DWR456SUM_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(IR456SUM_TOTAL, xxPICGUM, "F0")
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = " 1.업무비+인건비"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DwrTOTAL, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(IrTOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = " 1.업무비+인건비"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DwrTOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(IrTOTAL, xxPICGUM, "F0")
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = " 공,노"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DjSum(3, 1), xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DwkSum(3, 1), xxPICGUM, "F0")
-
-
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = " 직무(과목41)"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DsORG_TOTAL, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DsCHA_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = " 공,노"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DjSum(3, 1), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DwkSum(3, 1), xxPICGUM, "F0")
 
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = " 판관(과목111)"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DjSum(3, 2), xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DwkSum(3, 2), xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = " 직무(과목41)"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DsORG_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DsCHA_TOTAL, xxPICGUM, "F0")
 
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = " 2.사업비"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(Dwr456_TOTAL, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(Ir456_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = " 판관(과목111)"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DjSum(3, 2), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DwkSum(3, 2), xxPICGUM, "F0")
 
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "  경상"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DjSum(4, 1), xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DwkSum(4, 1), xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = " 2.사업비"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(Dwr456_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(Ir456_TOTAL, xxPICGUM, "F0")
 
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "    (과목411)"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DhORG_TOTAL, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DhCHA_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "  경상"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DjSum(4, 1), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DwkSum(4, 1), xxPICGUM, "F0")
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "    (과목412)"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DjSum(4, 2), xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DwkSum(4, 2), xxPICGUM, "F0")
+
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "    (과목411)"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DhORG_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DhCHA_TOTAL, xxPICGUM, "F0")
+
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "    (과목412)"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DjSum(4, 2), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DwkSum(4, 2), xxPICGUM, "F0")
 
         nSUM = 0
         ' One row is reserved here, and nGURAR_ROW remembers it so the 사업계 subtotal can be written
         ' back into it after the loop.
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        nGURAR_ROW = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        nGURAR_ROW = frm인쇄.fpS.RowCount - 1
         ' Positions start at 10, so GURARR인덱스정렬 entries 0 to 9 are skipped. Each position is
         ' mapped to a GURARR index, which also indexes DkSum.
         For j = 9 + 1 To nARR_ROW_MAX
@@ -415,22 +415,22 @@ Partial Public Class HABGE
         ' nPRINT_ROW is pointed back at the reserved row, so the subtotal lands above whatever
         ' rows followed it.
         nPRINT_ROW = nGURAR_ROW
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "사업계"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DkA_TOTAL_TEMP, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DkA_TOTAL_NANG_TEMP, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "사업계"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DkA_TOTAL_TEMP, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DkA_TOTAL_NANG_TEMP, xxPICGUM, "F0")
 
         ' A blank spacer row is added only when either subtotal is nonzero.
         If DkA_TOTAL_TEMP <> 0 Or DkA_TOTAL_NANG_TEMP <> 0 Then
-            vsn.fpS.RowCount += 1
+            frm인쇄.fpS.RowCount += 1
         End If
 
         ' The 비목 group repeats the same pattern, with fresh totals and a new reserved row.
         DkD_TOTAL_TEMP = 0
         DkD_TOTAL_NANG_TEMP = 0
-        vsn.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
 
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        nGURAR_ROW = vsn.fpS.RowCount - 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        nGURAR_ROW = frm인쇄.fpS.RowCount - 1
         nSUM = 0
         For j = 9 + 1 To nARR_ROW_MAX
             nCHASEONG_INDEX = GURARR인덱스정렬(j)
@@ -440,63 +440,63 @@ Partial Public Class HABGE
             End If
         Next j
         nPRINT_ROW = nGURAR_ROW
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "비목계"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DkD_TOTAL_TEMP, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DkD_TOTAL_NANG_TEMP, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "비목계"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DkD_TOTAL_TEMP, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DkD_TOTAL_NANG_TEMP, xxPICGUM, "F0")
 
         If DkD_TOTAL_TEMP <> 0 Or DkD_TOTAL_NANG_TEMP <> 0 Then
-            vsn.fpS.RowCount += 1
+            frm인쇄.fpS.RowCount += 1
         End If
         ' KNTOTAL adds the grand total and both group subtotals. For example, 900 + 500 + 250
         ' gives 1650 for the base period.
         KNTOTAL = DWR456SUM_TOTAL + DkA_TOTAL_TEMP + DkD_TOTAL_TEMP
         KNTOTAL_NANG = IR456SUM_TOTAL + DkA_TOTAL_NANG_TEMP + DkD_TOTAL_NANG_TEMP
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
 
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "경상금계"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(KNTOTAL, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(KNTOTAL_NANG, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "경상금계"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(KNTOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(KNTOTAL_NANG, xxPICGUM, "F0")
 
         ' This empty row separates the blocks, as do the other bare increments that follow.
-        vsn.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "집행잔액"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DjSum(5, 1), xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DwkSum(5, 1), xxPICGUM, "F0")
-        vsn.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "집행잔액"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DjSum(5, 1), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DwkSum(5, 1), xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
 
         ' 경상금계+잔액 adds the fifth reader row's column 1 to KNTOTAL. For example, 1650 + 350 gives
         ' 2000.
         DwrSUM_TOTAL = KNTOTAL + DjSum(5, 1)
         IrSUM_TOTAL = KNTOTAL_NANG + DwkSum(5, 1)
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "경상금계+잔액"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DwrSUM_TOTAL, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(IrSUM_TOTAL, xxPICGUM, "F0")
-        vsn.fpS.RowCount += 1
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "경상금계+잔액"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DwrSUM_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(IrSUM_TOTAL, xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
 
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "    2.전년도이월금"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DjSum(5, 2), xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DwkSum(5, 2), xxPICGUM, "F0")
-        vsn.fpS.RowCount += 1
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "    2.전년도이월금"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DjSum(5, 2), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DwkSum(5, 2), xxPICGUM, "F0")
+        frm인쇄.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
 
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = " 전체잔액"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = " 전체잔액"
         ' The 전체잔액 row reads account 398 directly from DkSum. Account 398 falls outside the 341 to
         ' 397 branch, so it is summed by the isCHA or the sign-reversed rule.
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DkSum(398, 1), xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(DkSum(398, 2), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DkSum(398, 1), xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(DkSum(398, 2), xxPICGUM, "F0")
 
 
-        vsn.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
 
         ' The 사업비 figure takes the carry-forward in column 2 of row 5 and account 398 away from
         ' the sum above. For example, 2000 − 400 − 600 gives 1000.
@@ -504,21 +504,21 @@ Partial Public Class HABGE
         IR456SUM_SUB = IrSUM_TOTAL - DwkSum(5, 2) - DkSum(398, 2)
 
 
-        vsn.fpS.RowCount += 1
-        nPRINT_ROW = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        nPRINT_ROW = frm인쇄.fpS.RowCount - 1
 
 
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("사업명", True)).Text = "사업비"
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D0", True)).Text = TRG(DWR456SUM_SUB, xxPICGUM, "F0")
-        vsn.fpS.Cells(nPRINT_ROW, vsn.pos("D3", True)).Text = TRG(IR456SUM_SUB, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("사업명", True)).Text = "사업비"
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D0", True)).Text = TRG(DWR456SUM_SUB, xxPICGUM, "F0")
+        frm인쇄.fpS.Cells(nPRINT_ROW, frm인쇄.pos("D3", True)).Text = TRG(IR456SUM_SUB, xxPICGUM, "F0")
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
         ' When cfg숫자 returns 0, the print form opens as an MDI child of config.n메인폼; otherwise it
         ' opens as a separate window.
         If cfg숫자("04", "Vs_출력", "") = 0 Then
-            vsn.MdiParent = config.n메인폼
+            frm인쇄.MdiParent = config.n메인폼
         End If
-        config.al독립폼.Add(New Object() {vsn, ""})
-        vsn.Show()
+        config.al독립폼.Add(New Object() {frm인쇄, ""})
+        frm인쇄.Show()
     End Sub
 End Class

@@ -12,39 +12,39 @@ Partial Public Class HABGE
     Private Sub PR_제조원가명세서인쇄_년월()
         ' A new print form is created on every call; it is added to config.al독립폼, paired with an
         ' empty string, just before it is shown.
-        vsn = New frmPRINT
-        vsn.Text = Me.Text
-        vsn.Title = Me.Text
-        vsn.c환경폭디폴트 = ""
-        vsn.c환경폰트디폴트 = ""
+        frm인쇄 = New frmPRINT
+        frm인쇄.Text = Me.Text
+        frm인쇄.Title = Me.Text
+        frm인쇄.c환경폭디폴트 = ""
+        frm인쇄.c환경폰트디폴트 = ""
         ' Each spFIELD row holds a column key, a picture format and a third value. The first
         ' period uses the "$금액" and "분할금액" columns and the second uses "제l기금액" and "제l기분할금액". Item
         ' amounts go in the 금액 columns and section subtotals go in the 분할 columns.
-        vsn.spFIELD = New String(,) {{"과목", "", ""}, {"$금액", config.xxPICGUM, "금액"}, _
+        frm인쇄.spFIELD = New String(,) {{"과목", "", ""}, {"$금액", config.xxPICGUM, "금액"}, _
                                      {"분할금액", config.xxPICGUM, "금액"}, {"제l기금액", config.xxPICGUM, "금액"}, _
                                      {"제l기분할금액", config.xxPICGUM, "금액"}}
-        vsn.spEXTEND = New String(,) {}
+        frm인쇄.spEXTEND = New String(,) {}
         ' All columns are right-aligned first and then the 과목 column found by pos is set back to
         ' left. Reversing the order would let the range assignment overwrite the label column's
         ' alignment.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        vsn.fpS.Columns(vsn.pos("과목", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        frm인쇄.fpS.Columns(frm인쇄.pos("과목", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         ' Every cell uses a text cell type, so each amount is stored exactly as the string that
         ' TRG formatted.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
-        fpUTIL.fp속성복사(vsn.fpS, myfps2, False)
-        ' Appends a comma and the two-digit last day of each period's closing month to vse and
-        ' vsg. The result is used only in the subtitles and column headers below.
-        Dim sDATE1 As String = vse & "," & STRZERO(LASTDAY(CTOD(YEAR4(vse & "-01"))), 2)
-        Dim 시작 As String = vsg & "," & STRZERO(LASTDAY(CTOD(YEAR4(vsg & "-01"))), 2)
-        ' There is one subtitle line per period: the first is built from vsd and sDATE1, the
-        ' second from vsf and 시작.
-        vsn.SubTitle = New String() {"제 " & YEAR4(vsd) & " 월 계 - 제 " & YEAR4(sDATE1), _
-                                    "제 " & YEAR4(vsf) & " 월 계 - 제 " & YEAR4(시작)}
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
+        fpUTIL.fp속성복사(frm인쇄.fpS, myfps2, False)
+        ' Appends a comma and the two-digit last day of each period's closing month to s당기종료월 and
+        ' s전기종료월. The result is used only in the subtitles and column headers below.
+        Dim sDATE1 As String = s당기종료월 & "," & STRZERO(LASTDAY(CTOD(YEAR4(s당기종료월 & "-01"))), 2)
+        Dim 시작 As String = s전기종료월 & "," & STRZERO(LASTDAY(CTOD(YEAR4(s전기종료월 & "-01"))), 2)
+        ' There is one subtitle line per period: the first is built from s당기시작월 and sDATE1, the
+        ' second from s전기시작월 and 시작.
+        frm인쇄.SubTitle = New String() {"제 " & YEAR4(s당기시작월) & " 월 계 - 제 " & YEAR4(sDATE1), _
+                                    "제 " & YEAR4(s전기시작월) & " 월 계 - 제 " & YEAR4(시작)}
         ' Only the two 금액 column headers are relabelled with their period range; the 분할 columns
         ' keep the labels set in spFIELD.
-        vsn.fpS.ColumnHeader.Cells(0, vsn.pos("$금액", True)).Text = "제 " & YEAR4(vsd) & " - 제 " & YEAR4(sDATE1) & " 기"
-        vsn.fpS.ColumnHeader.Cells(0, vsn.pos("제l기금액", True)).Text = "제 " & YEAR4(vsf) & " - 제 " & YEAR4(시작) & " 기"
+        frm인쇄.fpS.ColumnHeader.Cells(0, frm인쇄.pos("$금액", True)).Text = "제 " & YEAR4(s당기시작월) & " - 제 " & YEAR4(sDATE1) & " 기"
+        frm인쇄.fpS.ColumnHeader.Cells(0, frm인쇄.pos("제l기금액", True)).Text = "제 " & YEAR4(s전기시작월) & " - 제 " & YEAR4(시작) & " 기"
 
         Dim k As Integer
         Dim m As Integer
@@ -143,11 +143,11 @@ Partial Public Class HABGE
         If config.svFACC_JEGO <> 2 Then
             fMisu = New frmMisu
 
-            ' Lists each month value from vsd, stepping with MONTHCH2, until YEAR4 of the current
-            ' value compares greater than YEAR4(vse). A value is added only when StrASCAN returns
+            ' Lists each month value from s당기시작월, stepping with MONTHCH2, until YEAR4 of the current
+            ' value compares greater than YEAR4(s당기종료월). A value is added only when StrASCAN returns
             ' -1 for it, so no month is listed twice.
-            sMONTH1 = vsd
-            Do Until YEAR4(sMONTH1) > YEAR4(vse)
+            sMONTH1 = s당기시작월
+            Do Until YEAR4(sMONTH1) > YEAR4(s당기종료월)
                 If StrASCAN(fMisu.aMisuStat, sMONTH1) = -1 Then
                     arrStrADD(fMisu.aMisuStat, sMONTH1)
                 End If
@@ -159,7 +159,7 @@ Partial Public Class HABGE
             fMisu.ShowDialog()
             If fMisu.DialogResult <> Windows.Forms.DialogResult.OK Then
                 fMisu.Dispose()
-                vsn.Dispose()
+                frm인쇄.Dispose()
                 Exit Sub
             End If
             fMisu.Dispose()
@@ -167,8 +167,8 @@ Partial Public Class HABGE
             ' disposed.
             fMisu = New frmMisu
 
-            sMONTH1 = vsf
-            Do Until YEAR4(sMONTH1) > YEAR4(vsg)
+            sMONTH1 = s전기시작월
+            Do Until YEAR4(sMONTH1) > YEAR4(s전기종료월)
                 If StrASCAN(fMisu.aMisuStat, sMONTH1) = -1 Then
                     arrStrADD(fMisu.aMisuStat, sMONTH1)
                 End If
@@ -178,7 +178,7 @@ Partial Public Class HABGE
             fMisu.ShowDialog()
             If fMisu.DialogResult <> Windows.Forms.DialogResult.OK Then
                 fMisu.Dispose()
-                vsn.Dispose()
+                frm인쇄.Dispose()
                 Exit Sub
             End If
             fMisu.Dispose()
@@ -186,50 +186,50 @@ Partial Public Class HABGE
 
         ' These checks run in every mode, including mode 2. A False result exits before the
         ' database connection is opened.
-        If MainUt.MISUCHECK("5", vse, Nothing) = False Then
-            vsn.Dispose()
+        If MainUt.MISUCHECK("5", s당기종료월, Nothing) = False Then
+            frm인쇄.Dispose()
             Exit Sub
         End If
-        If MainUt.MISUCHECK("11", vsg, Nothing) = False Then
-            vsn.Dispose()
+        If MainUt.MISUCHECK("11", s전기종료월, Nothing) = False Then
+            frm인쇄.Dispose()
             Exit Sub
         End If
 
         Cursor = Cursors.WaitCursor
 
         ' This one connection is shared by the costing dialogs and by every command run through
-        ' vrv. The Finally at the end closes it, on the cancel paths too.
+        ' cmd회계. The Finally at the end closes it, on the cancel paths too.
         C = New System.Data.OleDb.OleDbConnection(config.ConnStr)
         Try
         C.Open()
-        vrv = C.CreateCommand
+        cmd회계 = C.CreateCommand
         If config.svFACC_JEGO <> 2 Then
             ' bJEGO3 is True only in mode 3 and is passed to both costing dialogs.
             bJEGO3 = config.svFACC_JEGO = 3
-            ' The dialog receives the open connection, a start built from vsd & "01", an end from
-            ' ENDDAY(vse & ",12"), and DAE1. On OK, DAE1 is replaced by the dialog's GIARR.
-            f선입선출 = New frm선입선출(C, vsd & "01", ENDDAY(vse & ",12"), DAE1, bJEGO3)
+            ' The dialog receives the open connection, a start built from s당기시작월 & "01", an end from
+            ' ENDDAY(s당기종료월 & ",12"), and DAE1. On OK, DAE1 is replaced by the dialog's GIARR.
+            f선입선출 = New frm선입선출(C, s당기시작월 & "01", ENDDAY(s당기종료월 & ",12"), DAE1, bJEGO3)
             If f선입선출.ShowDialog = Windows.Forms.DialogResult.OK Then
                 DAE1 = f선입선출.GIARR
                 f선입선출.Dispose()
             Else
                 f선입선출.Dispose()
                 Cursor = Cursors.Arrow
-                vsn.Dispose()
+                frm인쇄.Dispose()
                 Exit Sub
             End If
             ' When both ranges are identical the second costing run is skipped, and DAE2 gets its
             ' rows 1 to 5 by copy from DAE1 at 266.
-            If vsd = vsf And vse = vsg Then
+            If s당기시작월 = s전기시작월 And s당기종료월 = s전기종료월 Then
             Else
-                f선입선출 = New frm선입선출(C, vsf & "01", ENDDAY(vsg & ",12"), DAE2, bJEGO3)
+                f선입선출 = New frm선입선출(C, s전기시작월 & "01", ENDDAY(s전기종료월 & ",12"), DAE2, bJEGO3)
                 If f선입선출.ShowDialog = Windows.Forms.DialogResult.OK Then
                     DAE2 = f선입선출.GIARR
                     f선입선출.Dispose()
                 Else
                     f선입선출.Dispose()
                     Cursor = Cursors.Arrow
-                    vsn.Dispose()
+                    frm인쇄.Dispose()
                     Exit Sub
                 End If
             End If
@@ -246,11 +246,11 @@ Partial Public Class HABGE
 
         ' These are the month numbers of the first period's first and last months. They bound
         ' which H and S month columns are summed in the loop below.
-        iTigi2termCD = MONTH(CTOD(YEAR4(vsd & "-01")))
-        LASTI = MONTH(CTOD(YEAR4(vse & "-12")))
+        iTigi2termCD = MONTH(CTOD(YEAR4(s당기시작월 & "-01")))
+        LASTI = MONTH(CTOD(YEAR4(s당기종료월 & "-12")))
 
         ' In mode 1 only, the costing dialog's row-1 figures are added into the 이자 and 원가 columns
-        ' for month LASTI of every row (where 1 = 1). The tables are named with drLEFT(vse, 2) as
+        ' for month LASTI of every row (where 1 = 1). The tables are named with drLEFT(s당기종료월, 2) as
         ' a suffix. The two tables receive the two amounts in crossed order. The rows 1 to 5 read
         ' afterwards at 236 then replace these DAE1 values.
         If config.svFACC_JEGO = 1 Then
@@ -258,32 +258,32 @@ Partial Public Class HABGE
             sSDATE2 = "원가" & STRZERO(LASTI, 2)
             ' For example, with LASTI = 12 the statement sets 이자12 and 원가12, with the amounts
             ' placed into the SQL text by CStr.
-            vrv.CommandText = "Update 기금여상금" & drLEFT(vse, 2) & " set " & _
+            cmd회계.CommandText = "Update 기금여상금" & drLEFT(s당기종료월, 2) & " set " & _
                               sSDATE1 & " = " & sSDATE1 & " + " & CStr(DAE1(1, 2)) & ", " & _
                               sSDATE2 & " = " & sSDATE2 & " + " & CStr(DAE1(1, 1)) & " where 1 = 1"
-            vrv.ExecuteNonQuery()
-            vrv.CommandText = "Update 기금결산액" & drLEFT(vse, 2) & " set " & _
+            cmd회계.ExecuteNonQuery()
+            cmd회계.CommandText = "Update 기금결산액" & drLEFT(s당기종료월, 2) & " set " & _
                               sSDATE1 & " = " & sSDATE1 & " + " & CStr(DAE1(1, 1)) & ", " & _
                               sSDATE2 & " = " & sSDATE2 & " + " & CStr(DAE1(1, 2)) & " where 1 = 1"
-            vrv.ExecuteNonQuery()
+            cmd회계.ExecuteNonQuery()
         End If
         ' For example, with month bounds 1 and 12, each 잔액 row with a code below x계정최대인덱스
         ' contributes its H01 to H12 and S01 to S12 values.
-        vrv.CommandText = "select * from 잔액" & drLEFT(vsd, 2) & " where 과목코드 < " & config.x계정최대인덱스
-        vrx = vrv.ExecuteReader
-        While vrx.Read
+        cmd회계.CommandText = "select * from 잔액" & drLEFT(s당기시작월, 2) & " where 과목코드 < " & config.x계정최대인덱스
+        rd회계 = cmd회계.ExecuteReader
+        While rd회계.Read
             ' The account code is used directly as the index into DAE and config.GURARR.
-            k = vrx.Item("과목코드")
+            k = rd회계.Item("과목코드")
             For COL대차 = iTigi2termCD To LASTI
                 sSDATE1 = "H" & STRZERO(COL대차, 2)
                 sSDATE2 = "S" & STRZERO(COL대차, 2)
                 ' Codes 42 and 43 also add only their H values into the two sKEY totals. They
                 ' still pass through the general sign rule below as well.
                 If k = 42 Then
-                    sKEY금액 = sKEY금액 + vrx.Item(sSDATE1)
+                    sKEY금액 = sKEY금액 + rd회계.Item(sSDATE1)
                 End If
                 If k = 43 Then
-                    sKEY금액현금 = sKEY금액현금 + vrx.Item(sSDATE1)
+                    sKEY금액현금 = sKEY금액현금 + rd회계.Item(sSDATE1)
                 End If
                 ' Codes 341 to 398 take H values only. Any other code takes H minus S when its
                 ' GURARR entry starts with 4 or 5 and its group is not "54", or starts with 7 and
@@ -291,55 +291,55 @@ Partial Public Class HABGE
                 ' Or, the test reads as two And pairs. For example, H = 100 and S = 30 adds 70 in
                 ' the first case and subtracts 70 in the second.
                 If k >= 341 And k <= 398 Then
-                    DAE(k, 1) = DAE(k, 1) + vrx.Item(sSDATE1)
+                    DAE(k, 1) = DAE(k, 1) + rd회계.Item(sSDATE1)
                 Else
                     If (SUBS(config.GURARR(k), 1, 1) = "4" Or SUBS(config.GURARR(k), 1, 1) = "5") And MainUt.GURSTR_Int_Str(k, 1, "") <> "54" Or _
                         SUBS(config.GURARR(k), 1, 1) = "7" And MainUt.GURSTR_Int_Str(k, 1, "") = "76" Then
-                        DAE(k, 1) = DAE(k, 1) + vrx.Item(sSDATE1)
-                        DAE(k, 1) = DAE(k, 1) - vrx.Item(sSDATE2)
+                        DAE(k, 1) = DAE(k, 1) + rd회계.Item(sSDATE1)
+                        DAE(k, 1) = DAE(k, 1) - rd회계.Item(sSDATE2)
                     Else
-                        DAE(k, 1) = DAE(k, 1) - vrx.Item(sSDATE1)
-                        DAE(k, 1) = DAE(k, 1) + vrx.Item(sSDATE2)
+                        DAE(k, 1) = DAE(k, 1) - rd회계.Item(sSDATE1)
+                        DAE(k, 1) = DAE(k, 1) + rd회계.Item(sSDATE2)
                     End If
                 End If
             Next
         End While
-        vrx.Close()
+        rd회계.Close()
         ' In modes 1 and 2, DAE1 rows 1 to 5 are reloaded from the codes 1 to 5. iROW takes
         ' each record's code, so DAE1 row n holds the record for code n.
         If config.svFACC_JEGO = 1 Or config.svFACC_JEGO = 2 Then
-            vrv.CommandText = "select * from 잔액" & drLEFT(vsd, 2) & " where 과목코드 between 1 and 5"
-            vrx = vrv.ExecuteReader
-            While vrx.Read
-                k = vrx.Item("과목코드")
+            cmd회계.CommandText = "select * from 잔액" & drLEFT(s당기시작월, 2) & " where 과목코드 between 1 and 5"
+            rd회계 = cmd회계.ExecuteReader
+            While rd회계.Read
+                k = rd회계.Item("과목코드")
                 iROW = k
                 ' Column 1 starts from H00 and adds H minus S for the months before the period's
                 ' first month; it runs zero times when that month is 1. Column 2 starts from S00
                 ' and adds H minus S for months 1 through the closing month. For example, a first
                 ' month of 4 sums months 1 to 3 into column 1.
-                DAE1(iROW, 1) = vrx.Item("H00")
-                DAE1(iROW, 2) = vrx.Item("S00")
-                TIGI1MONTH = MONTH(CTOD(YEAR4(vsd & "-01")))
+                DAE1(iROW, 1) = rd회계.Item("H00")
+                DAE1(iROW, 2) = rd회계.Item("S00")
+                TIGI1MONTH = MONTH(CTOD(YEAR4(s당기시작월 & "-01")))
                 For COL대차 = 1 To TIGI1MONTH - 1
                     sSDATE1 = "H" & STRZERO(COL대차, 2)
                     sSDATE2 = "S" & STRZERO(COL대차, 2)
-                    DAE1(iROW, 1) = DAE1(iROW, 1) + vrx.Item(sSDATE1)
-                    DAE1(iROW, 1) = DAE1(iROW, 1) - vrx.Item(sSDATE2)
+                    DAE1(iROW, 1) = DAE1(iROW, 1) + rd회계.Item(sSDATE1)
+                    DAE1(iROW, 1) = DAE1(iROW, 1) - rd회계.Item(sSDATE2)
                 Next
-                TIGI1MONTH = MONTH(CTOD(YEAR4(vse & "-12")))
+                TIGI1MONTH = MONTH(CTOD(YEAR4(s당기종료월 & "-12")))
                 For COL대차 = 1 To TIGI1MONTH
                     sSDATE1 = "H" & STRZERO(COL대차, 2)
                     sSDATE2 = "S" & STRZERO(COL대차, 2)
-                    DAE1(iROW, 2) = DAE1(iROW, 2) + vrx.Item(sSDATE1)
-                    DAE1(iROW, 2) = DAE1(iROW, 2) - vrx.Item(sSDATE2)
+                    DAE1(iROW, 2) = DAE1(iROW, 2) + rd회계.Item(sSDATE1)
+                    DAE1(iROW, 2) = DAE1(iROW, 2) - rd회계.Item(sSDATE2)
                 Next
             End While
-            vrx.Close()
+            rd회계.Close()
         End If
         ' When both ranges are identical, no second read is made: column 2 copies column 1 for
         ' codes 40 up to x계정최대인덱스, along with DAE1 rows 1 to 5 and the two key totals. Codes below
         ' 40 keep zero in column 2.
-        If vsd = vsf And vse = vsg Then
+        If s당기시작월 = s전기시작월 And s당기종료월 = s전기종료월 Then
             For k = 40 To config.x계정최대인덱스
                 DAE(k, 2) = DAE(k, 1)
             Next
@@ -351,79 +351,79 @@ Partial Public Class HABGE
             fKEY금액 = sKEY금액
             fKEY금액현금 = sKEY금액현금
         Else
-            ' Otherwise the same accumulation is repeated for the second period, using vsf and
-            ' vsg, into column 2 and DAE2.
-            iTigi2termCD = MONTH(CTOD(YEAR4(vsf & "-01")))
-            LASTI = MONTH(CTOD(YEAR4(vsg & "-12")))
-            ' The mode 1 update is skipped when vse equals vsg, since it would target the same
+            ' Otherwise the same accumulation is repeated for the second period, using s전기시작월 and
+            ' s전기종료월, into column 2 and DAE2.
+            iTigi2termCD = MONTH(CTOD(YEAR4(s전기시작월 & "-01")))
+            LASTI = MONTH(CTOD(YEAR4(s전기종료월 & "-12")))
+            ' The mode 1 update is skipped when s당기종료월 equals s전기종료월, since it would target the same
             ' table and month columns that were already updated at 196.
-            If config.svFACC_JEGO = 1 And vse <> vsg Then
+            If config.svFACC_JEGO = 1 And s당기종료월 <> s전기종료월 Then
                 sSDATE1 = "이자" & STRZERO(LASTI, 2)
                 sSDATE2 = "원가" & STRZERO(LASTI, 2)
-                vrv.CommandText = "Update 기금여상금" & drLEFT(vsg, 2) & " set " & _
+                cmd회계.CommandText = "Update 기금여상금" & drLEFT(s전기종료월, 2) & " set " & _
                                   sSDATE1 & " = " & sSDATE1 & " + " & CStr(DAE2(1, 2)) & ", " & _
                                   sSDATE2 & " = " & sSDATE2 & " + " & CStr(DAE2(1, 1)) & " where 1 = 1"
-                vrv.ExecuteNonQuery()
-                vrv.CommandText = "Update 기금결산액" & drLEFT(vsg, 2) & " set " & _
+                cmd회계.ExecuteNonQuery()
+                cmd회계.CommandText = "Update 기금결산액" & drLEFT(s전기종료월, 2) & " set " & _
                                   sSDATE1 & " = " & sSDATE1 & " + " & CStr(DAE2(1, 1)) & ", " & _
                                   sSDATE2 & " = " & sSDATE2 & " + " & CStr(DAE2(1, 2)) & " where 1 = 1"
-                vrv.ExecuteNonQuery()
+                cmd회계.ExecuteNonQuery()
             End If
             ' Same rules as the first-period read at 208, applied to the second period's table and
             ' totals.
-            vrv.CommandText = "select * from 잔액" & drLEFT(vsf, 2) & " where 과목코드 < " & config.x계정최대인덱스
-            vrx = vrv.ExecuteReader
-            While vrx.Read
-                k = vrx.Item("과목코드")
+            cmd회계.CommandText = "select * from 잔액" & drLEFT(s전기시작월, 2) & " where 과목코드 < " & config.x계정최대인덱스
+            rd회계 = cmd회계.ExecuteReader
+            While rd회계.Read
+                k = rd회계.Item("과목코드")
                 For COL대차 = iTigi2termCD To LASTI
                     sSDATE1 = "H" & STRZERO(COL대차, 2)
                     sSDATE2 = "S" & STRZERO(COL대차, 2)
                     If k = 42 Then
-                        fKEY금액 = fKEY금액 + vrx.Item(sSDATE1)
+                        fKEY금액 = fKEY금액 + rd회계.Item(sSDATE1)
                     End If
                     If k = 43 Then
-                        fKEY금액현금 = fKEY금액현금 + vrx.Item(sSDATE1)
+                        fKEY금액현금 = fKEY금액현금 + rd회계.Item(sSDATE1)
                     End If
                     If k >= 341 And k <= 398 Then
-                        DAE(k, 2) = DAE(k, 2) + vrx.Item(sSDATE1)
+                        DAE(k, 2) = DAE(k, 2) + rd회계.Item(sSDATE1)
                     Else
                         If (SUBS(config.GURARR(k), 1, 1) = "4" Or SUBS(config.GURARR(k), 1, 1) = "5") And MainUt.GURSTR_Int_Str(k, 1, "") <> "54" Or _
                             SUBS(config.GURARR(k), 1, 1) = "7" And MainUt.GURSTR_Int_Str(k, 1, "") = "76" Then
-                            DAE(k, 2) = DAE(k, 2) + vrx.Item(sSDATE1)
-                            DAE(k, 2) = DAE(k, 2) - vrx.Item(sSDATE2)
+                            DAE(k, 2) = DAE(k, 2) + rd회계.Item(sSDATE1)
+                            DAE(k, 2) = DAE(k, 2) - rd회계.Item(sSDATE2)
                         Else
-                            DAE(k, 2) = DAE(k, 2) - vrx.Item(sSDATE1)
-                            DAE(k, 2) = DAE(k, 2) + vrx.Item(sSDATE2)
+                            DAE(k, 2) = DAE(k, 2) - rd회계.Item(sSDATE1)
+                            DAE(k, 2) = DAE(k, 2) + rd회계.Item(sSDATE2)
                         End If
                     End If
                 Next
             End While
-            vrx.Close()
+            rd회계.Close()
             ' Same reload as at 236, this time filling DAE2 from the second period's table.
             If config.svFACC_JEGO = 1 Or config.svFACC_JEGO = 2 Then
-                vrv.CommandText = "select * from 잔액" & drLEFT(vsf, 2) & " where 과목코드 between 1 and 5"
-                vrx = vrv.ExecuteReader
-                While vrx.Read
-                    k = vrx.Item("과목코드")
+                cmd회계.CommandText = "select * from 잔액" & drLEFT(s전기시작월, 2) & " where 과목코드 between 1 and 5"
+                rd회계 = cmd회계.ExecuteReader
+                While rd회계.Read
+                    k = rd회계.Item("과목코드")
                     iROW = k
-                    DAE2(iROW, 1) = vrx.Item("H00")
-                    DAE2(iROW, 2) = vrx.Item("S00")
-                    TIGI1MONTH = MONTH(CTOD(YEAR4(vsf & "-01")))
+                    DAE2(iROW, 1) = rd회계.Item("H00")
+                    DAE2(iROW, 2) = rd회계.Item("S00")
+                    TIGI1MONTH = MONTH(CTOD(YEAR4(s전기시작월 & "-01")))
                     For COL대차 = 1 To TIGI1MONTH - 1
                         sSDATE1 = "H" & STRZERO(COL대차, 2)
                         sSDATE2 = "S" & STRZERO(COL대차, 2)
-                        DAE2(iROW, 1) = DAE2(iROW, 1) + vrx.Item(sSDATE1)
-                        DAE2(iROW, 1) = DAE2(iROW, 1) - vrx.Item(sSDATE2)
+                        DAE2(iROW, 1) = DAE2(iROW, 1) + rd회계.Item(sSDATE1)
+                        DAE2(iROW, 1) = DAE2(iROW, 1) - rd회계.Item(sSDATE2)
                     Next
-                    TIGI1MONTH = MONTH(CTOD(YEAR4(vsg & "-12")))
+                    TIGI1MONTH = MONTH(CTOD(YEAR4(s전기종료월 & "-12")))
                     For COL대차 = 1 To TIGI1MONTH
                         sSDATE1 = "H" & STRZERO(COL대차, 2)
                         sSDATE2 = "S" & STRZERO(COL대차, 2)
-                        DAE2(iROW, 2) = DAE2(iROW, 2) + vrx.Item(sSDATE1)
-                        DAE2(iROW, 2) = DAE2(iROW, 2) - vrx.Item(sSDATE2)
+                        DAE2(iROW, 2) = DAE2(iROW, 2) + rd회계.Item(sSDATE1)
+                        DAE2(iROW, 2) = DAE2(iROW, 2) - rd회계.Item(sSDATE2)
                     Next
                 End While
-                vrx.Close()
+                rd회계.Close()
             End If
 
         End If
@@ -433,17 +433,17 @@ Partial Public Class HABGE
         C.Close()
         End Try
         Cursor = Cursors.Arrow
-        ' The grid is emptied and rows are appended one at a time, so vsm always holds the index
+        ' The grid is emptied and rows are appended one at a time, so n현재행 always holds the index
         ' of the newest row.
-        vsn.fpS.RowCount = 0
+        frm인쇄.fpS.RowCount = 0
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
 
         ' 번호 keeps this header row so that its 분할 cells can be filled at 375, once sSUM손금 is
         ' known.
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "Ⅱ.이 월 이 익 계 . . . . . . ."
-        번호 = vsm
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "Ⅱ.이 월 이 익 계 . . . . . . ."
+        번호 = n현재행
 
         ' Walks the accounts in config.GURARR인덱스정렬 order, starting from position 10. Of the codes
         ' with prefix "34", code "3410" is held aside as sFIRST금액/fFIRST금액, and every other one is
@@ -466,15 +466,15 @@ Partial Public Class HABGE
         sSUM손금 = s손금 - sFIRST금액
         fSUM손금 = f손금 - fFIRST금액
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
         m += 1
         ' This row's number is m + 1, using whatever value m holds after the F행추가 calls above.
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "     " & drSTR(m, 2) & "." & MainUt.GURSTR_Int2(173, 6, 16)
-        vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(sFIRST금액, config.xxPICGUM, ".")
-        vsn.fpS.Cells(번호, vsn.pos("분할금액", True)).Text = TRG(sSUM손금, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(fFIRST금액, config.xxPICGUM, ".")
-        vsn.fpS.Cells(번호, vsn.pos("제l기분할금액", True)).Text = TRG(fSUM손금, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "     " & drSTR(m, 2) & "." & MainUt.GURSTR_Int2(173, 6, 16)
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(sFIRST금액, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(번호, frm인쇄.pos("분할금액", True)).Text = TRG(sSUM손금, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(fFIRST금액, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(번호, frm인쇄.pos("제l기분할금액", True)).Text = TRG(fSUM손금, config.xxPICGUM, ".")
 
         m = 0
 
@@ -522,31 +522,31 @@ Partial Public Class HABGE
 
         ' This empty row is reserved as 출력행; its label and subtotal are written at 502, once
         ' sPERMIT금액 is known.
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        출력행 = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        출력행 = frm인쇄.fpS.RowCount - 1
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
         ' 번호2 keeps this header row so that its 분할 cells can receive JAN1 and JAN2 at 470.
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "Ⅱ-유 보 이 익 계 . . . . . ▽"
-        번호2 = vsm
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "Ⅱ-유 보 이 익 계 . . . . . ▽"
+        번호2 = n현재행
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "  >당 기 이 익. . . . . . . . . ."
-        vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(DAE1(1, 1), config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(DAE2(1, 1), config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "  >당 기 이 익. . . . . . . . . ."
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(DAE1(1, 1), config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(DAE2(1, 1), config.xxPICGUM, ".")
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "    Ⅰ.손 금 산 출 계 . . . . . ."
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "    Ⅰ.손 금 산 출 계 . . . . . ."
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "Ⅱ-인 부 이 익 계 . . . . . "
-        vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(sRESULT손금, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(fRESULT손금, config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "Ⅱ-인 부 이 익 계 . . . . . "
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(sRESULT손금, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(fRESULT손금, config.xxPICGUM, ".")
 
         ' A row is added only for indices 194 to 202 whose amount is nonzero in at least one
         ' period. The label is the GURARR text from its sixth character, with "." removed and
@@ -554,12 +554,12 @@ Partial Public Class HABGE
         For k = 194 To 202
             lPRINT = k
             If DAE금액(lPRINT, 1) <> 0 Or DAE금액(lPRINT, 2) <> 0 Then
-                vsn.fpS.RowCount += 1
-                vsm = vsn.fpS.RowCount - 1
+                frm인쇄.fpS.RowCount += 1
+                n현재행 = frm인쇄.fpS.RowCount - 1
                 s과목명 = SPACE(7) & STRT(SUBS(config.GURARR(lPRINT), 6, 10000000), ".", "")
-                vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = s과목명
-                vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(DAE금액(lPRINT, 1), config.xxPICGUM, ".")
-                vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(DAE금액(lPRINT, 2), config.xxPICGUM, ".")
+                frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = s과목명
+                frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(DAE금액(lPRINT, 1), config.xxPICGUM, ".")
+                frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(DAE금액(lPRINT, 2), config.xxPICGUM, ".")
                 sSECOND금액 = sSECOND금액 + DAE금액(lPRINT, 1)
                 fSECOND금액 = fSECOND금액 + DAE금액(lPRINT, 2)
             End If
@@ -569,23 +569,23 @@ Partial Public Class HABGE
         sDAE금액N = sRESULT손금 - sSECOND금액
         fDAE금액N = fRESULT손금 - fSECOND금액
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "이월이익잉여금"
-        vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(sDAE금액N, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(fDAE금액N, config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "이월이익잉여금"
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(sDAE금액N, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(fDAE금액N, config.xxPICGUM, ".")
 
         ' For example, DAE1(1,1) = 200, sDAE금액N = 800 and DAE1(1,2) = 300 give JAN1 = 700.
         JAN1 = DAE1(1, 1) + sDAE금액N - DAE1(1, 2)
         JAN2 = DAE2(1, 1) + fDAE금액N - DAE2(1, 2)
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "Ⅲ."
-        vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(DAE1(1, 2), config.xxPICGUM, ".")
-        vsn.fpS.Cells(번호2, vsn.pos("분할금액", True)).Text = TRG(JAN1, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(DAE2(1, 2), config.xxPICGUM, ".")
-        vsn.fpS.Cells(번호2, vsn.pos("제l기분할금액", True)).Text = TRG(JAN2, config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "Ⅲ."
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(DAE1(1, 2), config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(번호2, frm인쇄.pos("분할금액", True)).Text = TRG(JAN1, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(DAE2(1, 2), config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(번호2, frm인쇄.pos("제l기분할금액", True)).Text = TRG(JAN2, config.xxPICGUM, ".")
 
         ' Mode 3 writes none of this block and counts it as zero. The other modes add a header row
         ' (번호3) and three item rows, then fill the header's 분할 cells with the row-2 column 1
@@ -594,53 +594,53 @@ Partial Public Class HABGE
             sPERMIT금액 = 0
             fPERMIT금액 = 0
         Else
-            vsn.fpS.RowCount += 1
-            vsm = vsn.fpS.RowCount - 1
-            vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "###기타계정-타계정대체이익.... "
-            번호3 = vsm
-            vsn.fpS.RowCount += 1
-            vsm = vsn.fpS.RowCount - 1
-            vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "  가. 고정자산처분이익. . . . ."
-            vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(DAE1(2, 1), config.xxPICGUM, ".")
-            vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(DAE2(2, 1), config.xxPICGUM, ".")
-            vsn.fpS.RowCount += 1
-            vsm = vsn.fpS.RowCount - 1
-            vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "  나. 전계정대체이익. . . . ."
-            vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(sSOSUM금액, config.xxPICGUM, ".")
-            vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(fSOSUM금액, config.xxPICGUM, ".")
+            frm인쇄.fpS.RowCount += 1
+            n현재행 = frm인쇄.fpS.RowCount - 1
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "###기타계정-타계정대체이익.... "
+            번호3 = n현재행
+            frm인쇄.fpS.RowCount += 1
+            n현재행 = frm인쇄.fpS.RowCount - 1
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "  가. 고정자산처분이익. . . . ."
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(DAE1(2, 1), config.xxPICGUM, ".")
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(DAE2(2, 1), config.xxPICGUM, ".")
+            frm인쇄.fpS.RowCount += 1
+            n현재행 = frm인쇄.fpS.RowCount - 1
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "  나. 전계정대체이익. . . . ."
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(sSOSUM금액, config.xxPICGUM, ".")
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(fSOSUM금액, config.xxPICGUM, ".")
             sPERMIT금액 = DAE1(2, 1) + sSOSUM금액 - DAE1(2, 2)
             fPERMIT금액 = DAE2(2, 1) + fSOSUM금액 - DAE2(2, 2)
-            vsn.fpS.RowCount += 1
-            vsm = vsn.fpS.RowCount - 1
-            vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "  다. 기타이익. . . . . . . . "
-            vsn.fpS.Cells(vsm, vsn.pos("$금액", True)).Text = TRG(DAE1(2, 2), config.xxPICGUM, ".")
-            vsn.fpS.Cells(번호3, vsn.pos("분할금액", True)).Text = TRG(sPERMIT금액, config.xxPICGUM, ".")
-            vsn.fpS.Cells(vsm, vsn.pos("제l기금액", True)).Text = TRG(DAE2(2, 2), config.xxPICGUM, ".")
-            vsn.fpS.Cells(번호3, vsn.pos("제l기분할금액", True)).Text = TRG(fPERMIT금액, config.xxPICGUM, ".")
+            frm인쇄.fpS.RowCount += 1
+            n현재행 = frm인쇄.fpS.RowCount - 1
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "  다. 기타이익. . . . . . . . "
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("$금액", True)).Text = TRG(DAE1(2, 2), config.xxPICGUM, ".")
+            frm인쇄.fpS.Cells(번호3, frm인쇄.pos("분할금액", True)).Text = TRG(sPERMIT금액, config.xxPICGUM, ".")
+            frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기금액", True)).Text = TRG(DAE2(2, 2), config.xxPICGUM, ".")
+            frm인쇄.fpS.Cells(번호3, frm인쇄.pos("제l기분할금액", True)).Text = TRG(fPERMIT금액, config.xxPICGUM, ".")
         End If
         ' Goes back to the row reserved at 415 and writes JAN1 + sPERMIT금액 there.
-        vsm = 출력행
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "처분가능이익....."
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(JAN1 + sPERMIT금액, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(JAN2 + fPERMIT금액, config.xxPICGUM, ".")
+        n현재행 = 출력행
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "처분가능이익....."
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(JAN1 + sPERMIT금액, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(JAN2 + fPERMIT금액, config.xxPICGUM, ".")
 
         ' For example, sSUM손금 = 380, JAN1 = 150 and sPERMIT금액 = 50 give JAN3 = 180.
         JAN3 = sSUM손금 - (JAN1 + sPERMIT금액)
         JAN4 = fSUM손금 - (JAN2 + fPERMIT금액)
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "사내유보처분액...."
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(JAN3, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(JAN4, config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "사내유보처분액...."
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(JAN3, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(JAN4, config.xxPICGUM, ".")
 
         ' Reserves the header row for this section. Items with prefix "39" or "43" are passed to
         ' F행추가 with the JANXP totals, and the header itself is written at 534.
         JANXP1 = 0
         JANXP2 = 0
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        출력행 = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        출력행 = frm인쇄.fpS.RowCount - 1
 
         m = 0
         For k = 10 To iUB
@@ -656,33 +656,33 @@ Partial Public Class HABGE
             End If
         Next
 
-        vsm = 출력행
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "      Ⅰ기부금-이월금후공. . . . .▽"
+        n현재행 = 출력행
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "      Ⅰ기부금-이월금후공. . . . .▽"
         If config.svFACC_JEGO = 3 Then
             JANXP1 = JANXP1 + JANXP1CH
             JANXP2 = JANXP2 + JANXP2CH
         End If
 
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(JANXP1, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(JANXP2, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(JANXP1, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(JANXP2, config.xxPICGUM, ".")
 
         ' For example, JAN3 = 180 less JANXP1 = 30 leaves JAN5 = 150.
         JAN5 = JAN3 - JANXP1
         JAN6 = JAN4 - JANXP2
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "배당가능이익 . . . . ."
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(JAN5, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(JAN6, config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "배당가능이익 . . . . ."
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(JAN5, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(JAN6, config.xxPICGUM, ".")
 
         ' The same reserved-header pattern is used for prefix "47": the header row is kept as 출력행
         ' and filled at 568.
         sTHIRD금액 = 0
         fTHIRD금액 = 0
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        출력행 = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        출력행 = frm인쇄.fpS.RowCount - 1
 
         m = 0
         For k = 10 To iUB
@@ -693,20 +693,20 @@ Partial Public Class HABGE
             End If
         Next
 
-        vsm = 출력행
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "      Ⅰ. 이익준비금. . . . . . . . .▽"
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(sTHIRD금액, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(fTHIRD금액, config.xxPICGUM, ".")
+        n현재행 = 출력행
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "      Ⅰ. 이익준비금. . . . . . . . .▽"
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(sTHIRD금액, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(fTHIRD금액, config.xxPICGUM, ".")
 
         ' A new row is added only when either period total is nonzero. Otherwise the next
         ' section's header at 590 is written onto the current last row instead of onto a new one.
-        If sTHIRD금액 <> 0 Or fTHIRD금액 <> 0 Then vsn.fpS.RowCount += 1
+        If sTHIRD금액 <> 0 Or fTHIRD금액 <> 0 Then frm인쇄.fpS.RowCount += 1
 
         ' Prefix "48" items are collected under a header row reserved here.
         sFORTH금액 = 0
         fFORTH금액 = 0
-        vsm = vsn.fpS.RowCount - 1
-        출력행 = vsn.fpS.RowCount - 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        출력행 = frm인쇄.fpS.RowCount - 1
 
         m = 0
         For k = 10 To iUB
@@ -717,14 +717,14 @@ Partial Public Class HABGE
             End If
         Next
 
-        vsm = 출력행
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "      임의적립금▽"
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(sFORTH금액, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(fFORTH금액, config.xxPICGUM, ".")
+        n현재행 = 출력행
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "      임의적립금▽"
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(sFORTH금액, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(fFORTH금액, config.xxPICGUM, ".")
 
         ' If both totals are zero no extra row is added; the total row at 601 is always appended
         ' after whatever row is last.
-        If sFORTH금액 <> 0 Or fFORTH금액 <> 0 Then vsn.fpS.RowCount += 1
+        If sFORTH금액 <> 0 Or fFORTH금액 <> 0 Then frm인쇄.fpS.RowCount += 1
 
         ' For example, JAN5 = 150, sTHIRD금액 = 20 and sFORTH금액 = 30 give JAN7 = 140.
         JAN7 = JAN5 + sTHIRD금액 - sFORTH금액
@@ -732,17 +732,17 @@ Partial Public Class HABGE
         JAN9 = JAN7 + os잡수입 - os잡손실
         JAN10 = JAN8 + of잡수입 - of잡손실
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "이월이익잉여금 계"
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(JAN9, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(JAN10, config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "이월이익잉여금 계"
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(JAN9, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(JAN10, config.xxPICGUM, ".")
 
         ' Prefix "36" items are collected under a header row reserved here, and the total is
         ' written at 619.
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        출력행 = vsn.fpS.RowCount - 1
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        출력행 = frm인쇄.fpS.RowCount - 1
         m = 0
         For k = 10 To iUB
             lPRINT = config.GURARR인덱스정렬(k)
@@ -752,33 +752,33 @@ Partial Public Class HABGE
             End If
         Next
 
-        vsm = 출력행
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = " Ⅲ. 임 의 적 립 금.▽"
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(sFIFTH금액, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(fFIFTH금액, config.xxPICGUM, ".")
+        n현재행 = 출력행
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = " Ⅲ. 임 의 적 립 금.▽"
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(sFIFTH금액, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(fFIFTH금액, config.xxPICGUM, ".")
 
         ' As at 573, a new row follows only when the section has a nonzero total, and the final
         ' row at 629 is then appended after it.
-        If sFIFTH금액 <> 0 Or fFIFTH금액 <> 0 Then vsn.fpS.RowCount += 1
+        If sFIFTH금액 <> 0 Or fFIFTH금액 <> 0 Then frm인쇄.fpS.RowCount += 1
 
         ' For example, JAN9 = 140 less sFIFTH금액 = 40 leaves JAN11 = 100.
         JAN11 = JAN9 - sFIFTH금액
         JAN12 = JAN10 - fFIFTH금액
 
-        vsn.fpS.RowCount += 1
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos("과목", True)).Text = "차기이월이익금"
-        vsn.fpS.Cells(vsm, vsn.pos("분할금액", True)).Text = TRG(JAN11, config.xxPICGUM, ".")
-        vsn.fpS.Cells(vsm, vsn.pos("제l기분할금액", True)).Text = TRG(JAN12, config.xxPICGUM, ".")
+        frm인쇄.fpS.RowCount += 1
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("과목", True)).Text = "차기이월이익금"
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("분할금액", True)).Text = TRG(JAN11, config.xxPICGUM, ".")
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos("제l기분할금액", True)).Text = TRG(JAN12, config.xxPICGUM, ".")
 
         Cursor = Cursors.Arrow
         ' When cfg숫자("HNM", "MONEYUNIT", "") returns 0, the form becomes an MDI child of
         ' config.n메인폼; otherwise it is shown as its own window. Show does not block.
         If cfg숫자("HNM", "MONEYUNIT", "") = 0 Then
-            vsn.MdiParent = config.n메인폼
+            frm인쇄.MdiParent = config.n메인폼
         End If
-        config.al독립폼.Add(New Object() {vsn, ""})
-        vsn.Show()
+        config.al독립폼.Add(New Object() {frm인쇄, ""})
+        frm인쇄.Show()
     End Sub
 
 

@@ -7,60 +7,60 @@ Partial Public Class HABGE
 
 #Region "계정별손익계산서 - PR_손익계산서인쇄_년월"
     ''' <summary>
-    ''' Builds the two-year comparison in a report window (vsn) in four steps. First it sets up the
+    ''' Builds the two-year comparison in a report window (frm인쇄) in four steps. First it sets up the
     ''' window and runs any closing or inventory dialogs. It then reads the ledger rows into AR1 for
-    ''' the current year (vsd) and AR2 for the prior year (vsf), rolls those rows up into the aGW
+    ''' the current year (s당기시작월) and AR2 for the prior year (s전기시작월), rolls those rows up into the aGW
     ''' groups, and writes section, group and account rows into the grid. Any failed check or
     ''' cancelled dialog exits before a single row is written.
     ''' </summary>
     Private Sub PR_손익계산서인쇄_년월()
         ' When e6EgGHlmH returns False the method ends before any window is created or registered.
         If e6EgGHlmH(9532) = False Then Exit Sub
-        vsn = New frmPRINT
-        vsn.Text = Me.Text : vsn.Title = Me.Text
-        vsn.c환경폭디폴트 = eaFkVdCf4(1788272)
-        vsn.c환경폰트디폴트 = eaFkVdCf4(1788318)
+        frm인쇄 = New frmPRINT
+        frm인쇄.Text = Me.Text : frm인쇄.Title = Me.Text
+        frm인쇄.c환경폭디폴트 = eaFkVdCf4(1788272)
+        frm인쇄.c환경폰트디폴트 = eaFkVdCf4(1788318)
         ' Five field rows are defined: the first has no number format, and the other four use
         ' config.xxPICGUM, matching the one text column and four amount columns filled below.
-        vsn.spFIELD = New String(,) {{eaFkVdCf4(1788368), "", ""}, {eaFkVdCf4(1788376), config.xxPICGUM, eaFkVdCf4(1788384)}, {eaFkVdCf4(1788394), config.xxPICGUM, eaFkVdCf4(1788404)}, {eaFkVdCf4(1788414), config.xxPICGUM, eaFkVdCf4(1788422)}, {eaFkVdCf4(1788432), config.xxPICGUM, eaFkVdCf4(1788442)}} ' 너비,
-        vsn.spEXTEND = New String(,) {}
-        ' Every column is right-aligned first, and then the single column found by vsn.pos is
+        frm인쇄.spFIELD = New String(,) {{eaFkVdCf4(1788368), "", ""}, {eaFkVdCf4(1788376), config.xxPICGUM, eaFkVdCf4(1788384)}, {eaFkVdCf4(1788394), config.xxPICGUM, eaFkVdCf4(1788404)}, {eaFkVdCf4(1788414), config.xxPICGUM, eaFkVdCf4(1788422)}, {eaFkVdCf4(1788432), config.xxPICGUM, eaFkVdCf4(1788442)}} ' 너비,
+        frm인쇄.spEXTEND = New String(,) {}
+        ' Every column is right-aligned first, and then the single column found by frm인쇄.pos is
         ' centered; swapping the two lines would lose the centering.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        vsn.fpS.Columns(vsn.pos(eaFkVdCf4(1788452), True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        frm인쇄.fpS.Columns(frm인쇄.pos(eaFkVdCf4(1788452), True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         ' All cells become plain text cells, so every amount must be formatted into a string with
         ' util.TRG before it is written.
-        vsn.fpS.Columns(0, vsn.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
-        fpUTIL.fp속성복사(vsn.fpS, myfps2, False)
+        frm인쇄.fpS.Columns(0, frm인쇄.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
+        fpUTIL.fp속성복사(frm인쇄.fpS, myfps2, False)
 
         ' These are closing-date strings made of the year value, a suffix and the month's last day
         ' padded to two digits (a last day of 5 would become "05"); below they are used only
         ' through util.YEAR4 for titles and headers.
-        Dim jd당년 As String = Me.vsd & eaFkVdCf4(1788460) & util.STRZERO(util.LASTDAY(util.CTOD(util.YEAR4(Me.vsd & eaFkVdCf4(1788466)))), 2)
-        Dim jd전년 As String = Me.vsf & eaFkVdCf4(1788476) & util.STRZERO(util.LASTDAY(util.CTOD(util.YEAR4(Me.vsf & eaFkVdCf4(1788482)))), 2)
+        Dim jd당년 As String = Me.s당기시작월 & eaFkVdCf4(1788460) & util.STRZERO(util.LASTDAY(util.CTOD(util.YEAR4(Me.s당기시작월 & eaFkVdCf4(1788466)))), 2)
+        Dim jd전년 As String = Me.s전기시작월 & eaFkVdCf4(1788476) & util.STRZERO(util.LASTDAY(util.CTOD(util.YEAR4(Me.s전기시작월 & eaFkVdCf4(1788482)))), 2)
         ' The subtitles list the prior year first and then the current year, while the two column
         ' headers below are set for each year separately.
-        vsn.SubTitle = New String() {eaFkVdCf4(1788492) & util.YEAR4(jd전년) & eaFkVdCf4(1788506), eaFkVdCf4(1788516) & util.YEAR4(jd당년) & eaFkVdCf4(1788530)}
-        vsn.fpS.ColumnHeader.Cells(0, vsn.pos(eaFkVdCf4(1788540), True)).Text = eaFkVdCf4(1788548) & util.YEAR4(jd당년) & eaFkVdCf4(1788558)
-        vsn.fpS.ColumnHeader.Cells(0, vsn.pos(eaFkVdCf4(1788570), True)).Text = eaFkVdCf4(1788578) & util.YEAR4(jd전년) & eaFkVdCf4(1788588)
-        vsn.is소제목공통폰트적용 = True
+        frm인쇄.SubTitle = New String() {eaFkVdCf4(1788492) & util.YEAR4(jd전년) & eaFkVdCf4(1788506), eaFkVdCf4(1788516) & util.YEAR4(jd당년) & eaFkVdCf4(1788530)}
+        frm인쇄.fpS.ColumnHeader.Cells(0, frm인쇄.pos(eaFkVdCf4(1788540), True)).Text = eaFkVdCf4(1788548) & util.YEAR4(jd당년) & eaFkVdCf4(1788558)
+        frm인쇄.fpS.ColumnHeader.Cells(0, frm인쇄.pos(eaFkVdCf4(1788570), True)).Text = eaFkVdCf4(1788578) & util.YEAR4(jd전년) & eaFkVdCf4(1788588)
+        frm인쇄.is소제목공통폰트적용 = True
 
-        ' With svFACC_JEGO = 1 a forced closing dialog runs first; vsf is added to its list only
-        ' when it differs from vsd, so one year is never listed twice.
+        ' With svFACC_JEGO = 1 a forced closing dialog runs first; s전기시작월 is added to its list only
+        ' when it differs from s당기시작월, so one year is never listed twice.
         If config.svFACC_JEGO = 1 Then
             Dim frm As New frmMisu
-            util.arrStrADD(frm.aMisuStat, Me.vsd)
-            If Me.vsd <> Me.vsf Then util.arrStrADD(frm.aMisuStat, Me.vsf)
+            util.arrStrADD(frm.aMisuStat, Me.s당기시작월)
+            If Me.s당기시작월 <> Me.s전기시작월 Then util.arrStrADD(frm.aMisuStat, Me.s전기시작월)
             frm.is강제총결산 = True
             frm.ShowDialog()
             ' Any result other than OK disposes the dialog and cancels the whole report; on OK the
             ' dialog is disposed as well.
-            If frm.DialogResult <> System.Windows.Forms.DialogResult.OK Then frm.Dispose() : vsn.Dispose() : Exit Sub
+            If frm.DialogResult <> System.Windows.Forms.DialogResult.OK Then frm.Dispose() : frm인쇄.Dispose() : Exit Sub
             frm.Dispose()
         End If
         ' Both years must pass MISUCHECK; if either returns False, nothing is read.
-        If MainUt.MISUCHECK(eaFkVdCf4(1788600), Me.vsd, Nothing) = False Then vsn.Dispose() : Exit Sub
-        If MainUt.MISUCHECK(eaFkVdCf4(1788614), Me.vsf, Nothing) = False Then vsn.Dispose() : Exit Sub
+        If MainUt.MISUCHECK(eaFkVdCf4(1788600), Me.s당기시작월, Nothing) = False Then frm인쇄.Dispose() : Exit Sub
+        If MainUt.MISUCHECK(eaFkVdCf4(1788614), Me.s전기시작월, Nothing) = False Then frm인쇄.Dispose() : Exit Sub
         ' AR1 and AR2 are indexed by account position in config.GURARR, using columns 1 and 2 for
         ' the two amount sides and column 3 for the net; column 0 is never used, and every cell
         ' starts at zero.
@@ -78,7 +78,7 @@ Partial Public Class HABGE
             For T0I = 1 To 5
                 AR1(T0I + 40 - 1, 3) = aGI1(T0I, 2)
             Next
-            If Me.vsd = Me.vsf Then '당년/전년도 같으면
+            If Me.s당기시작월 = Me.s전기시작월 Then '당년/전년도 같으면
                 For T0I = 1 To 5
                     AR2(T0I + 40 - 1, 3) = aGI1(T0I, 2)
                 Next
@@ -116,19 +116,19 @@ Partial Public Class HABGE
         aGW(19, 2) = eaFkVdCf4(1789576) : aGW(19, 3) = New String() {eaFkVdCf4(1789598), eaFkVdCf4(1789606), eaFkVdCf4(1789614), eaFkVdCf4(1789622), eaFkVdCf4(1789630), eaFkVdCf4(1789638), eaFkVdCf4(1789646)} : aGW(19, 5) = eaFkVdCf4(1789654)
         ' The month of the date built from each year becomes the count of monthly field pairs
         ' summed per row; if that month is 12, fields 01 to 12 are added.
-        Dim A_1월수 As Integer = util.MONTH(util.CTOD(util.YEAR4(Me.vsd & eaFkVdCf4(1789660))))
-        Dim F_1월수 As Integer = util.MONTH(util.CTOD(util.YEAR4(Me.vsf & eaFkVdCf4(1789670))))
+        Dim A_1월수 As Integer = util.MONTH(util.CTOD(util.YEAR4(Me.s당기시작월 & eaFkVdCf4(1789660))))
+        Dim F_1월수 As Integer = util.MONTH(util.CTOD(util.YEAR4(Me.s전기시작월 & eaFkVdCf4(1789670))))
         '-----------------------
         Dim cnn As OleDbConnection = New OleDbConnection(config.ConnStr)
         ' The connection stays open for the first-in-first-out dialogs and both queries; the
-        ' command and the reader live in the form fields vrv and vrx.
+        ' command and the reader live in the form fields cmd회계 and rd회계.
         cnn.Open()
-        vrv = cnn.CreateCommand
+        cmd회계 = cnn.CreateCommand
         Try
         If config.svFACC_JEGO = 3 Then '선입선출법 관련
             ' The dialog receives the open connection, a start string, the period end from
             ' util.ENDDAY and the current-year array; only OK replaces aGI1 with its GIARR.
-            Dim frm As New frm선입선출(cnn, Me.vsd & eaFkVdCf4(1789680), util.ENDDAY(Me.vsd & eaFkVdCf4(1789690)), aGI1, False)
+            Dim frm As New frm선입선출(cnn, Me.s당기시작월 & eaFkVdCf4(1789680), util.ENDDAY(Me.s당기시작월 & eaFkVdCf4(1789690)), aGI1, False)
             If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 aGI1 = frm.GIARR
                 frm.Dispose()
@@ -141,8 +141,8 @@ Partial Public Class HABGE
             End If
             ' A second dialog runs only for a distinct prior year; when the years match, aGI2 is
             ' left as declared, and AR2 is later copied from AR1 anyway.
-            If Me.vsd <> Me.vsf Then
-                frm = New frm선입선출(cnn, Me.vsf & eaFkVdCf4(1789700), util.ENDDAY(Me.vsf & eaFkVdCf4(1789710)), aGI2, False)
+            If Me.s당기시작월 <> Me.s전기시작월 Then
+                frm = New frm선입선출(cnn, Me.s전기시작월 & eaFkVdCf4(1789700), util.ENDDAY(Me.s전기시작월 & eaFkVdCf4(1789710)), aGI2, False)
                 If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                     aGI2 = frm.GIARR
                     frm.Dispose()
@@ -154,31 +154,31 @@ Partial Public Class HABGE
             End If
         End If
         '-----------------------
-        vrv.CommandText = eaFkVdCf4(1789720) & util.drLEFT(Me.vsd, 2) & eaFkVdCf4(1789758)
-        vrx = vrv.ExecuteReader
+        cmd회계.CommandText = eaFkVdCf4(1789720) & util.drLEFT(Me.s당기시작월, 2) & eaFkVdCf4(1789758)
+        rd회계 = cmd회계.ExecuteReader
         Dim TGMSTR As String, TGMSTR2 As String, ix As Integer
         Dim TTT As String, IJ As Integer
         Dim aG1 As Decimal, aG2 As Decimal, aG3 As Decimal, aG4 As Decimal, aG5 As Decimal, aD As Decimal
-        Do While vrx.Read
+        Do While rd회계.Read
             ' The record's index selects both the AR1 row and the config.GURARR entry, so it must
             ' be within the array bounds.
-            T0I = vrx.Item(eaFkVdCf4(1789792))
+            T0I = rd회계.Item(eaFkVdCf4(1789792))
             If config.svFACC_JEGO = 1 And (T0I >= 40 And T0I <= 44) Then GoTo NextRecord '재고고정인경우 40~44는 건너뜀.
 
             ' Depending on the entry's first character and the GURSTR_Int_Str test, the opening
             ' amount is assigned to column 1 or column 2; the other column stays zero until the
             ' monthly sums are added.
             If util.SUBS(config.GURARR(T0I), 1, 1) = eaFkVdCf4(1789804) And MainUt.GURSTR_Int_Str(T0I, 1, eaFkVdCf4(1789810)) <> eaFkVdCf4(1789816) Then ' 1열반영
-                AR1(T0I, 1) = CDec(vrx.Item(eaFkVdCf4(1789822)))
+                AR1(T0I, 1) = CDec(rd회계.Item(eaFkVdCf4(1789822)))
             Else
-                AR1(T0I, 2) = CDec(vrx.Item(eaFkVdCf4(1789836)))
+                AR1(T0I, 2) = CDec(rd회계.Item(eaFkVdCf4(1789836)))
             End If
             ' Each month adds one field pair; for example, an opening 100 in column 1 plus monthly
             ' amounts of 400 and 200 gives 500 in column 1 and 200 in column 2.
             For ix = 1 To A_1월수 ' 각월수의 금액 합
                 TGMSTR = eaFkVdCf4(1789850) & util.STRZERO(ix, 2) : TGMSTR2 = eaFkVdCf4(1789856) & util.STRZERO(ix, 2)
-                AR1(T0I, 1) += vrx.Item(TGMSTR)
-                AR1(T0I, 2) += vrx.Item(TGMSTR2)
+                AR1(T0I, 1) += rd회계.Item(TGMSTR)
+                AR1(T0I, 2) += rd회계.Item(TGMSTR2)
             Next
 
             ' The same test decides the sign of the net: with 500 and 200 the first branch gives
@@ -198,7 +198,7 @@ NextRecord:
                 AR1(40, 3) += aGI1(T0I - 40, 2)
             End If
         Loop
-        vrx.Close()
+        rd회계.Close()
         '-----------------------------
         For T0I = 10 To B_ARR_당월
             TTT = util.drLEFT(config.GURARR(T0I), 1)
@@ -234,7 +234,7 @@ NextRecord:
         aG3 = aG1 - aG2
         ' For matching years the prior side is copied from the current side (columns 1 to 3), aD
         ' equals aG3 and no second query runs.
-        If Me.vsd = Me.vsf Then
+        If Me.s당기시작월 = Me.s전기시작월 Then
             For T0I = 1 To B_ARR_당월
                 For ix = 1 To 3
                     AR2(T0I, ix) = AR1(T0I, ix)
@@ -243,23 +243,23 @@ NextRecord:
             aD = aG3
         Else
             '-----------------------
-            vrv.CommandText = eaFkVdCf4(1789934) & util.drLEFT(Me.vsf, 2) & eaFkVdCf4(1789972)
-            vrx = vrv.ExecuteReader
-            Do While vrx.Read
-                T0I = vrx.Item(eaFkVdCf4(1790006))
+            cmd회계.CommandText = eaFkVdCf4(1789934) & util.drLEFT(Me.s전기시작월, 2) & eaFkVdCf4(1789972)
+            rd회계 = cmd회계.ExecuteReader
+            Do While rd회계.Read
+                T0I = rd회계.Item(eaFkVdCf4(1790006))
                 If config.svFACC_JEGO = 1 And (T0I >= 40 And T0I <= 44) Then GoTo NextRecord2 '재고고정인경우 40~44는 건너뜀.
 
                 If util.SUBS(config.GURARR(T0I), 1, 1) = eaFkVdCf4(1790018) And MainUt.GURSTR_Int_Str(T0I, 1, eaFkVdCf4(1790024)) <> eaFkVdCf4(1790030) Then ' 1열반영
                     ' Unlike the current-year pass, the field value is assigned here without CDec
                     ' and relies on implicit conversion to Decimal.
-                    AR2(T0I, 1) = vrx.Item(eaFkVdCf4(1790036))
+                    AR2(T0I, 1) = rd회계.Item(eaFkVdCf4(1790036))
                 Else
-                    AR2(T0I, 2) = vrx.Item(eaFkVdCf4(1790050))
+                    AR2(T0I, 2) = rd회계.Item(eaFkVdCf4(1790050))
                 End If
                 For ix = 1 To F_1월수 ' 각월수의 금액 합
                     TGMSTR = eaFkVdCf4(1790064) & util.STRZERO(ix, 2) : TGMSTR2 = eaFkVdCf4(1790070) & util.STRZERO(ix, 2)
-                    AR2(T0I, 1) += vrx.Item(TGMSTR)
-                    AR2(T0I, 2) += vrx.Item(TGMSTR2)
+                    AR2(T0I, 1) += rd회계.Item(TGMSTR)
+                    AR2(T0I, 2) += rd회계.Item(TGMSTR2)
                 Next
 
                 If util.SUBS(config.GURARR(T0I), 1, 1) = eaFkVdCf4(1790076) And MainUt.GURSTR_Int_Str(T0I, 1, eaFkVdCf4(1790082)) <> eaFkVdCf4(1790088) Then
@@ -275,7 +275,7 @@ NextRecord2:
                     AR2(40, 3) += aGI2(T0I - 40, 2)
                 End If
             Loop
-            vrx.Close()
+            rd회계.Close()
             '-----------------------------
             For T0I = 10 To B_ARR_당월
                 TTT = util.drLEFT(config.GURARR(T0I), 1)
@@ -310,12 +310,12 @@ NextRecord2:
             Next
         Next
         '-----------------------------
-        vsn.fpS.RowCount = 0
-        ' Each new row is appended by raising RowCount, and vsm keeps the index of the row just
+        frm인쇄.fpS.RowCount = 0
+        ' Each new row is appended by raising RowCount, and n현재행 keeps the index of the row just
         ' added for the cell writes that follow.
-        vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790148), True)).Text = eaFkVdCf4(1790156)
-        vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+        frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790148), True)).Text = eaFkVdCf4(1790156)
+        frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
         ' The first section covers entries whose four-character key starts with one character,
         ' listed in sorted order.
         For T0I = 10 To B_ARR_당월
@@ -325,34 +325,34 @@ NextRecord2:
                 ' that account, so the group total appears above its accounts.
                 For ix = 1 To aGW.GetUpperBound(0)
                     If TTT = aGW(ix, 5) Then
-                        vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-                        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790190), True)).Text = CStr(aGW(ix, 2))
-                        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790198), True)).Text = util.TRG(aGW(ix, 1), config.xxPICGUM, eaFkVdCf4(1790206))
-                        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790212), True)).Text = util.TRG(aGW(ix, 6), config.xxPICGUM, eaFkVdCf4(1790220))
+                        frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+                        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790190), True)).Text = CStr(aGW(ix, 2))
+                        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790198), True)).Text = util.TRG(aGW(ix, 1), config.xxPICGUM, eaFkVdCf4(1790206))
+                        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790212), True)).Text = util.TRG(aGW(ix, 6), config.xxPICGUM, eaFkVdCf4(1790220))
                     End If
                 Next
                 ' An account is listed only if at least one of its six amounts is nonzero, while
                 ' the matching group rows are written even when all of these amounts are zero.
                 If AR1(IJ, 1) <> 0 Or AR1(IJ, 2) <> 0 Or AR1(IJ, 3) <> 0 Or AR2(IJ, 1) <> 0 Or AR2(IJ, 2) <> 0 Or AR2(IJ, 3) <> 0 Then
-                    vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790226), True)).Text = MainUt.GURSTR_Full(IJ)
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790234), True)).Text = util.TRG(AR1(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790242))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790248), True)).Text = util.TRG(AR1(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790258))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790264), True)).Text = util.TRG(AR2(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790272))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790278), True)).Text = util.TRG(AR2(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790288))
+                    frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790226), True)).Text = MainUt.GURSTR_Full(IJ)
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790234), True)).Text = util.TRG(AR1(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790242))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790248), True)).Text = util.TRG(AR1(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790258))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790264), True)).Text = util.TRG(AR2(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790272))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790278), True)).Text = util.TRG(AR2(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790288))
                 End If
             End If
         Next
         ' The first section always ends with the group 9 total, whatever accounts appeared.
-        vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790294), True)).Text = CStr(aGW(9, 2))
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790302), True)).Text = util.TRG(aGW(9, 1), config.xxPICGUM, eaFkVdCf4(1790310))
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790316), True)).Text = util.TRG(aGW(9, 6), config.xxPICGUM, eaFkVdCf4(1790324))
-        vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+        frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790294), True)).Text = CStr(aGW(9, 2))
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790302), True)).Text = util.TRG(aGW(9, 1), config.xxPICGUM, eaFkVdCf4(1790310))
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790316), True)).Text = util.TRG(aGW(9, 6), config.xxPICGUM, eaFkVdCf4(1790324))
+        frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
         '
-        vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790330), True)).Text = eaFkVdCf4(1790338)
-        vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+        frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790330), True)).Text = eaFkVdCf4(1790338)
+        frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
         For T0I = 10 To B_ARR_당월
             IJ = config.GURARR인덱스정렬(T0I) : TTT = util.drLEFT(config.GURARR(IJ), 4)
             ' The second section takes keys starting with either of two characters, and the
@@ -360,71 +360,71 @@ NextRecord2:
             If util.drLEFT(TTT, 1) = eaFkVdCf4(1790366) OrElse util.drLEFT(TTT, 1) = eaFkVdCf4(1790372) Then
                 For ix = 1 To aGW.GetUpperBound(0)
                     If TTT = aGW(ix, 5) Then
-                        vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-                        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790378), True)).Text = CStr(aGW(ix, 2))
-                        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790386), True)).Text = util.TRG(aGW(ix, 1), config.xxPICGUM, eaFkVdCf4(1790394))
-                        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790400), True)).Text = util.TRG(aGW(ix, 6), config.xxPICGUM, eaFkVdCf4(1790408))
+                        frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+                        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790378), True)).Text = CStr(aGW(ix, 2))
+                        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790386), True)).Text = util.TRG(aGW(ix, 1), config.xxPICGUM, eaFkVdCf4(1790394))
+                        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790400), True)).Text = util.TRG(aGW(ix, 6), config.xxPICGUM, eaFkVdCf4(1790408))
                     End If
                 Next
                 If AR1(IJ, 1) <> 0 Or AR1(IJ, 2) <> 0 Or AR1(IJ, 3) <> 0 Or AR2(IJ, 1) <> 0 Or AR2(IJ, 2) <> 0 Or AR2(IJ, 3) <> 0 Then
-                    vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790414), True)).Text = MainUt.GURSTR_Int2(IJ, 6, 16).Trim
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790422), True)).Text = util.TRG(AR1(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790430))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790436), True)).Text = util.TRG(AR1(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790446))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790452), True)).Text = util.TRG(AR2(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790460))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790466), True)).Text = util.TRG(AR2(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790476))
+                    frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790414), True)).Text = MainUt.GURSTR_Int2(IJ, 6, 16).Trim
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790422), True)).Text = util.TRG(AR1(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790430))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790436), True)).Text = util.TRG(AR1(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790446))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790452), True)).Text = util.TRG(AR2(IJ, 1), config.xxPICGUM, eaFkVdCf4(1790460))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790466), True)).Text = util.TRG(AR2(IJ, 2), config.xxPICGUM, eaFkVdCf4(1790476))
                 End If
 
                 ' After the account with this key, the group 12 total and a new section heading
                 ' are written, so the next section begins at that point in the sorted order.
                 If TTT = eaFkVdCf4(1790482) Then
-                    vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790494), True)).Text = CStr(aGW(12, 2))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790502), True)).Text = util.TRG(aGW(12, 1), config.xxPICGUM, eaFkVdCf4(1790510))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790516), True)).Text = util.TRG(aGW(12, 6), config.xxPICGUM, eaFkVdCf4(1790524))
-                    vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+                    frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790494), True)).Text = CStr(aGW(12, 2))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790502), True)).Text = util.TRG(aGW(12, 1), config.xxPICGUM, eaFkVdCf4(1790510))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790516), True)).Text = util.TRG(aGW(12, 6), config.xxPICGUM, eaFkVdCf4(1790524))
+                    frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
                     '
-                    vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790530), True)).Text = eaFkVdCf4(1790538)
-                    vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+                    frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790530), True)).Text = eaFkVdCf4(1790538)
+                    frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
                 End If
                 ' After the account with this key, the group 18 total is written with no heading
                 ' after it.
                 If TTT = eaFkVdCf4(1790566) Then
-                    vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790578), True)).Text = CStr(aGW(18, 2))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790586), True)).Text = util.TRG(aGW(18, 1), config.xxPICGUM, eaFkVdCf4(1790594))
-                    vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790600), True)).Text = util.TRG(aGW(18, 6), config.xxPICGUM, eaFkVdCf4(1790608))
+                    frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790578), True)).Text = CStr(aGW(18, 2))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790586), True)).Text = util.TRG(aGW(18, 1), config.xxPICGUM, eaFkVdCf4(1790594))
+                    frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790600), True)).Text = util.TRG(aGW(18, 6), config.xxPICGUM, eaFkVdCf4(1790608))
                 End If
             End If
         Next
         ' This row shows aG3 and aD with a top border, separating the figures derived from the
         ' three categories from the account rows.
-        vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790614), True)).Text = eaFkVdCf4(1790622)
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790636), True)).Text = util.TRG(aG3, config.xxPICGUM, eaFkVdCf4(1790646))
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790652), True)).Text = util.TRG(aD, config.xxPICGUM, eaFkVdCf4(1790662))
-        vsn.fpS.RowCount += 1 : vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(vsm, 0, vsm, vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790668), True)).Text = CStr(aGW(19, 2))
+        frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790614), True)).Text = eaFkVdCf4(1790622)
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790636), True)).Text = util.TRG(aG3, config.xxPICGUM, eaFkVdCf4(1790646))
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790652), True)).Text = util.TRG(aD, config.xxPICGUM, eaFkVdCf4(1790662))
+        frm인쇄.fpS.RowCount += 1 : n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(n현재행, 0, n현재행, frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790668), True)).Text = CStr(aGW(19, 2))
         ' The final row adds each year's category result to the group 19 total; for example, 2000
         ' plus aG3 of 1800 shows 3800.
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790676), True)).Text = util.TRG(aGW(19, 1) + aG3, config.xxPICGUM, eaFkVdCf4(1790684))
-        vsn.fpS.Cells(vsm, vsn.pos(eaFkVdCf4(1790690), True)).Text = util.TRG(aGW(19, 6) + aD, config.xxPICGUM, eaFkVdCf4(1790698))
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790676), True)).Text = util.TRG(aGW(19, 1) + aG3, config.xxPICGUM, eaFkVdCf4(1790684))
+        frm인쇄.fpS.Cells(n현재행, frm인쇄.pos(eaFkVdCf4(1790690), True)).Text = util.TRG(aGW(19, 6) + aD, config.xxPICGUM, eaFkVdCf4(1790698))
 
         Finally
-            vrv.Dispose() : cnn.Dispose()
+            cmd회계.Dispose() : cnn.Dispose()
         End Try
 
         Me.Cursor = Cursors.Arrow
         ' When the cfg숫자 setting is 0 the report opens as an MDI child of config.n메인폼; otherwise
         ' it opens as a separate window, and in both cases it opens without blocking this form.
-        If util.cfg숫자(eaFkVdCf4(1790704), eaFkVdCf4(1790720), "") = 0 Then vsn.MdiParent = config.n메인폼
+        If util.cfg숫자(eaFkVdCf4(1790704), eaFkVdCf4(1790720), "") = 0 Then frm인쇄.MdiParent = config.n메인폼
         ' The new window is added to config.al독립폼 with an empty second element just before it is
         ' shown.
-        config.al독립폼.Add(New Object() {vsn, ""})
-        vsn.Show()
+        config.al독립폼.Add(New Object() {frm인쇄, ""})
+        frm인쇄.Show()
     End Sub
 #End Region
 

@@ -220,10 +220,10 @@ Partial Public Class HABGE
 	Private vsa As String
 	Private vsb As String
 	Private vsc As String
-	Private vsd As String
-	Private vse As String
-	Private vsf As String
-	Private vsg As String
+	Private s당기시작월 As String
+	Private s당기종료월 As String
+	Private s전기시작월 As String
+	Private s전기종료월 As String
 	Private vsh As Int32
 	Private vsi As Int32
 	Private vsj As Int32
@@ -242,12 +242,12 @@ Partial Public Class HABGE
 		If config.DemoCheck(vry, vrz, vsh, vsi, True) = False Then Exit Sub
 		If config.DemoCheck(vsa, vsb, vsj, vsk, True) = False Then Exit Sub
 
-		vsd = util.drLEFT(vry, 5)
-		vse = util.drLEFT(vrz, 5)
-		vsf = util.drLEFT(vsa, 5)
-		vsg = util.drLEFT(vsb, 5)
-		' vsc takes the same value as vsd, the first five characters of the first start string.
-		vsc = vsd
+		s당기시작월 = util.drLEFT(vry, 5)
+		s당기종료월 = util.drLEFT(vrz, 5)
+		s전기시작월 = util.drLEFT(vsa, 5)
+		s전기종료월 = util.drLEFT(vsb, 5)
+		' vsc takes the same value as s당기시작월, the first five characters of the first start string.
+		vsc = s당기시작월
 
 
 		If rd시산표.Checked Then

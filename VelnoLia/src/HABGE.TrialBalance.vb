@@ -11,7 +11,7 @@ Partial Public Class HABGE
     ''' and defines the category table sRearr. It reads each account's totals into kjARR, optionally
     ''' replaces the rows for codes 40 to 45 with first-in-first-out figures, and rolls the accounts
     ''' into category subtotals and a grand total. It then writes category rows, detail rows and a
-    ''' final total row into vsn.fpS.
+    ''' final total row into frm인쇄.fpS.
     ''' </summary>
     Private Sub PR_시산표인쇄()
 
@@ -47,7 +47,7 @@ Partial Public Class HABGE
 
         ' Returns before any form or connection exists, so a failed check leaves nothing to clean
         ' up.
-        If MISUCHECK("", vsd, Nothing) = False Then Exit Sub
+        If MISUCHECK("", s당기시작월, Nothing) = False Then Exit Sub
 
         Dim vsCHA, vsDAE As String
         Dim sRearr(,) As Object
@@ -55,10 +55,10 @@ Partial Public Class HABGE
         Dim fr선입선출 As frm선입선출
 
         '전체
-        vsn = New frmPRINT
+        frm인쇄 = New frmPRINT
 
 
-        With vsn
+        With frm인쇄
             'ㅇ필드타이틀
             .spFIELD = New String(,) {{"코드", xxPICGUM, "계정"},
                                       {"전기이월", xxPICGUM, "전기이월"},
@@ -83,7 +83,7 @@ Partial Public Class HABGE
 
             .fpS.Columns(0, .fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
 
-            fp속성복사(vsn.fpS, myfps, False)
+            fp속성복사(frm인쇄.fpS, myfps, False)
 
         End With
 
@@ -105,7 +105,7 @@ Partial Public Class HABGE
         vsFL소계 = True
         svSUBTITLE = vsc & "" & STRZERO(LASTDAY(CTOD(YEAR4(vsc & ""))), 2)
 
-        With vsn
+        With frm인쇄
             .SubTitle = {YEAR4(vsc) & "년 - " & YEAR4(svSUBTITLE)}
         End With
 
@@ -254,20 +254,20 @@ Partial Public Class HABGE
             End If
         End If
 
-        ' vrv and vrx are fields of the form, not locals, so they are reused across calls.
-        vrv = vConn.CreateCommand()
-        vrv.CommandText = "" & drLEFT(vsc, 2) & ""
-        vrx = vrv.ExecuteReader()
+        ' cmd회계 and rd회계 are fields of the form, not locals, so they are reused across calls.
+        cmd회계 = vConn.CreateCommand()
+        cmd회계.CommandText = "" & drLEFT(vsc, 2) & ""
+        rd회계 = cmd회계.ExecuteReader()
 
-        While vrx.Read()
-            vsROW = CInt(vrx(""))
+        While rd회계.Read()
+            vsROW = CInt(rd회계(""))
             ' The opening value seeds the debit or credit column according to the account's side.
             ' Example for a debit-side account: opening 100, monthly debits 30, monthly credits 10
             ' give column 2 = 130, column 3 = 10 and balance column 1 = 120.
             If isCHA(vsROW) Then
-                kjARR(vsROW, 2) = CDec(vrx(""))
+                kjARR(vsROW, 2) = CDec(rd회계(""))
             Else
-                kjARR(vsROW, 3) = CDec(vrx(""))
+                kjARR(vsROW, 3) = CDec(rd회계(""))
             End If
 
             For j = 1 To vsMONTH
@@ -275,11 +275,11 @@ Partial Public Class HABGE
                 vsDAE = "" & STRZERO(j, 2)
                 ' The reader values are added to Decimal through late binding, one month at a
                 ' time.
-                kjARR(vsROW, 2) += vrx(vsCHA)
-                kjARR(vsROW, 3) += vrx(vsDAE)
+                kjARR(vsROW, 2) += rd회계(vsCHA)
+                kjARR(vsROW, 3) += rd회계(vsDAE)
                 If j = vsMONTH Then
-                    kjARR(vsROW, 5) += vrx(vsCHA)
-                    kjARR(vsROW, 6) += vrx(vsDAE)
+                    kjARR(vsROW, 5) += rd회계(vsCHA)
+                    kjARR(vsROW, 6) += rd회계(vsDAE)
                 End If
             Next
 
@@ -311,7 +311,7 @@ Partial Public Class HABGE
         ' The reader is closed before its connection; everything below works only on the in-memory
         ' arrays.
         Finally
-            If vrx IsNot Nothing Then vrx.Close()
+            If rd회계 IsNot Nothing Then rd회계.Close()
             vConn.Close()
         End Try
 
@@ -349,31 +349,31 @@ Partial Public Class HABGE
         Next
 
         ' The grid is emptied first, because every row below is appended by increasing RowCount.
-        vsn.fpS.RowCount = 0
+        frm인쇄.fpS.RowCount = 0
 
         For VSROW = 1 To sRearr.GetUpperBound(0)
             ' Category row: subtotal column 1 goes to "계정", and the label from column 7 goes to
             ' "수량_누계".
             If intSOJ <> 2 Then '전체
-                vsn.fpS.RowCount += 1
-                vsm = vsn.fpS.RowCount - 1
+                frm인쇄.fpS.RowCount += 1
+                n현재행 = frm인쇄.fpS.RowCount - 1
 
                 '항목 있고 합계도 계산했으면...
-                vsn.fpS.Cells(CInt(vsm), vsn.pos("계정", True)).Text = TRG(sRearr(VSROW, 1), xxPICGUM)
-                vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_전기이월", True)).Text = TRG(sRearr(VSROW, 5), xxPICGUM) '금액_전기이월
-                vsn.fpS.Cells(CInt(vsm), vsn.pos("수량_증가", True)).Text = TRG(sRearr(VSROW, 2), xxPICGUM)
-                vsn.fpS.Cells(CInt(vsm), vsn.pos("수량_누계", True)).Text = CStr(sRearr(VSROW, 7))
-                vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_증가", True)).Text = TRG(sRearr(VSROW, 3), xxPICGUM)
-                vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_당기상각", True)).Text = TRG(sRearr(VSROW, 6), xxPICGUM)
-                vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_차기이월", True)).Text = TRG(sRearr(VSROW, 4), xxPICGUM)
+                frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("계정", True)).Text = TRG(sRearr(VSROW, 1), xxPICGUM)
+                frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_전기이월", True)).Text = TRG(sRearr(VSROW, 5), xxPICGUM) '금액_전기이월
+                frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("수량_증가", True)).Text = TRG(sRearr(VSROW, 2), xxPICGUM)
+                frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("수량_누계", True)).Text = CStr(sRearr(VSROW, 7))
+                frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_증가", True)).Text = TRG(sRearr(VSROW, 3), xxPICGUM)
+                frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_당기상각", True)).Text = TRG(sRearr(VSROW, 6), xxPICGUM)
+                frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_차기이월", True)).Text = TRG(sRearr(VSROW, 4), xxPICGUM)
 
                 ' Row 1 gets only a bottom border. Rows 10, 13 and 19, the 합계, 유형자산 and 무형자산
                 ' lines, are boxed above and below.
                 If VSROW = 1 Or VSROW = 10 Or VSROW = 13 Or VSROW = 19 Then
                     If VSROW = 1 Then
-                        vsn.fpS.Cells(CInt(vsm), 0, CInt(vsm), vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+                        frm인쇄.fpS.Cells(CInt(n현재행), 0, CInt(n현재행), frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
                     Else
-                        vsn.fpS.Cells(CInt(vsm), 0, CInt(vsm), vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, util_Farpoint.BottomBorder)
+                        frm인쇄.fpS.Cells(CInt(n현재행), 0, CInt(n현재행), frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, util_Farpoint.BottomBorder)
                     End If
                 End If
             End If
@@ -390,17 +390,17 @@ Partial Public Class HABGE
                         If kjARR(kjREC, 1) = 0 And kjARR(kjREC, 2) = 0 And kjARR(kjREC, 3) = 0 And kjARR(kjREC, 4) = 0 And kjARR(kjREC, 5) = 0 And kjARR(kjREC, 6) = 0 Then
                         Else
 
-                            vsn.fpS.RowCount += 1
-                            vsm = vsn.fpS.RowCount - 1
+                            frm인쇄.fpS.RowCount += 1
+                            n현재행 = frm인쇄.fpS.RowCount - 1
 
                             '항목 있고 합계도 계산했으면...
-                            vsn.fpS.Cells(CInt(vsm), vsn.pos("계정", True)).Text = TRG(kjARR(kjREC, 1), xxPICGUM)
-                            vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_전기이월", True)).Text = TRG(kjARR(kjREC, 5), xxPICGUM) '금액_전기이월
-                            vsn.fpS.Cells(CInt(vsm), vsn.pos("수량_증가", True)).Text = TRG(kjARR(kjREC, 2), xxPICGUM)
-                            vsn.fpS.Cells(CInt(vsm), vsn.pos("수량_누계", True)).Text = GURSTR_Full(kjREC)
-                            vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_증가", True)).Text = TRG(kjARR(kjREC, 3), xxPICGUM)
-                            vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_당기상각", True)).Text = TRG(kjARR(kjREC, 6), xxPICGUM)
-                            vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_차기이월", True)).Text = TRG(kjARR(kjREC, 4), xxPICGUM)
+                            frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("계정", True)).Text = TRG(kjARR(kjREC, 1), xxPICGUM)
+                            frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_전기이월", True)).Text = TRG(kjARR(kjREC, 5), xxPICGUM) '금액_전기이월
+                            frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("수량_증가", True)).Text = TRG(kjARR(kjREC, 2), xxPICGUM)
+                            frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("수량_누계", True)).Text = GURSTR_Full(kjREC)
+                            frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_증가", True)).Text = TRG(kjARR(kjREC, 3), xxPICGUM)
+                            frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_당기상각", True)).Text = TRG(kjARR(kjREC, 6), xxPICGUM)
+                            frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_차기이월", True)).Text = TRG(kjARR(kjREC, 4), xxPICGUM)
 
                         End If
 
@@ -411,24 +411,24 @@ Partial Public Class HABGE
         Next
 
         '합계
-        vsn.fpS.RowCount += 1
+        frm인쇄.fpS.RowCount += 1
         ' The closing total row gets only a top border, and its label cell is a single space.
-        vsm = vsn.fpS.RowCount - 1
-        vsn.fpS.Cells(CInt(vsm), 0, CInt(vsm), vsn.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
-        vsn.fpS.Cells(CInt(vsm), vsn.pos("계정", True)).Text = TRG(H154_SUM_GYE_HOISAI, xxPICGUM)
-        vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_전기이월", True)).Text = TRG(H154_SUM_GYE_BOGWANG, xxPICGUM)
-        vsn.fpS.Cells(CInt(vsm), vsn.pos("수량_증가", True)).Text = TRG(H154_SUM_CA_HOISAI, xxPICGUM)
-        vsn.fpS.Cells(CInt(vsm), vsn.pos("수량_누계", True)).Text = " "
-        vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_증가", True)).Text = TRG(H154_SUM_GYE_JANTAK, xxPICGUM)
-        vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_당기상각", True)).Text = TRG(H154_SUM_CA_BOGWANG, xxPICGUM)
-        vsn.fpS.Cells(CInt(vsm), vsn.pos("금액_차기이월", True)).Text = TRG(H154_SUM_CA_JANTAK, xxPICGUM)
+        n현재행 = frm인쇄.fpS.RowCount - 1
+        frm인쇄.fpS.Cells(CInt(n현재행), 0, CInt(n현재행), frm인쇄.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
+        frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("계정", True)).Text = TRG(H154_SUM_GYE_HOISAI, xxPICGUM)
+        frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_전기이월", True)).Text = TRG(H154_SUM_GYE_BOGWANG, xxPICGUM)
+        frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("수량_증가", True)).Text = TRG(H154_SUM_CA_HOISAI, xxPICGUM)
+        frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("수량_누계", True)).Text = " "
+        frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_증가", True)).Text = TRG(H154_SUM_GYE_JANTAK, xxPICGUM)
+        frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_당기상각", True)).Text = TRG(H154_SUM_CA_BOGWANG, xxPICGUM)
+        frm인쇄.fpS.Cells(CInt(n현재행), frm인쇄.pos("금액_차기이월", True)).Text = TRG(H154_SUM_CA_JANTAK, xxPICGUM)
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
         ' If the setting reads 0, the preview opens as an MDI child of the main form; otherwise it
         ' opens as a standalone window.
-        If cfg숫자("자동입력", "2010년대", "") = 0 Then vsn.MdiParent = config.n메인폼
-        config.al독립폼.Add(New Object() {vsn, ""})
-        vsn.Show()
+        If cfg숫자("자동입력", "2010년대", "") = 0 Then frm인쇄.MdiParent = config.n메인폼
+        config.al독립폼.Add(New Object() {frm인쇄, ""})
+        frm인쇄.Show()
 
     End Sub
 

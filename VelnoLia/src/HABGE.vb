@@ -87,9 +87,9 @@ Partial Public Class HABGE
     ''' reader left open affects later queries on the same connection.
     ''' </summary>
     Dim vru As System.Data.OleDb.OleDbConnection
-    Dim vrv As System.Data.OleDb.OleDbCommand
+    Dim cmd회계 As System.Data.OleDb.OleDbCommand
     Dim vrw As System.Data.OleDb.OleDbCommandBuilder
-    Dim vrx As System.Data.OleDb.OleDbDataReader
+    Dim rd회계 As System.Data.OleDb.OleDbDataReader
     Dim sql As String
     Dim dk1234 As String
     Dim 전년도월1 As String '여기서 전년도월은 인쇄할때 인쇄내용에 들어가는 연월
@@ -103,7 +103,7 @@ Partial Public Class HABGE
     Dim row3总 As Integer '보고식 손익계산서 로우값 설정
     Dim col1, col2 As Integer
     Dim vsl As ArrayList
-    Dim vsm As Decimal
+    Dim n현재행 As Decimal
     ''' <summary>
     ''' This field holds a frmPRINT instance.
     ''' </summary>
