@@ -7,38 +7,38 @@ Partial Public Class ITEMLISTpr
     ''' <summary>
     ''' Lets the user choose a report type, a customer or supplier, branches and print options, then
     ''' prints on a background thread while a timer polls its progress. The print click locks the
-    ''' option controls through F버튼설정(True), creates the frmPRINT held in yjn and starts thread yiq
-    ''' running F재고보고서. Each Timer1 tick reads yir to move the progress bar and elapsed time; once yis
-    ''' is True it unlocks the controls and shows yjn. The options travel as one 11-character
+    ''' option controls through F버튼설정(True), creates the frmPRINT held in frm인쇄 and starts thread th재고보고서
+    ''' running F재고보고서. Each Timer1 tick reads n진행값 to move the progress bar and elapsed time; once is출력완료
+    ''' is True it unlocks the controls and shows frm인쇄. The options travel as one 11-character
     ''' string, each checkbox as "I" or "N" plus a two-digit sort index at positions 8–9. It is read
     ''' on load and written back on close only when it changed.
     ''' </summary>
-    Dim yin As Integer, yio As Integer, yip As String
+    Dim n작업구분 As Integer, n거래처코드 As Integer, s거래처명 As String
     ''' <summary>
-    ''' yiq is the print thread, yir the progress count compared against PBar1.Maximum, and yis the
+    ''' th재고보고서 is the print thread, n진행값 the progress count compared against PBar1.Maximum, and is출력완료 the
     ''' flag that makes the next tick finish the run.
     ''' </summary>
-    Dim yiq As System.Threading.Thread, yir As Integer, yis As Boolean
+    Dim th재고보고서 As System.Threading.Thread, n진행값 As Integer, is출력완료 As Boolean
     ''' <summary>
     ''' Start of the current print in seconds, stamped by F버튼설정(True) and subtracted on each tick to
     ''' get elapsed time.
     ''' </summary>
-    Dim yit As Integer
+    Dim n시작초 As Integer
     ''' <summary>
     ''' Cleared just before an Enter-key lookup, passed into G_EDIT, and set back to True after
     ''' every lookup.
     ''' </summary>
     Dim yje As Boolean   '//전지점적용때문에 사용함 
     '[CFG]---
-    Dim yjk As String, yjl As String, yjm As String
+    Dim yjk As String, yjl As String, s출력조건 As String
     ''' <summary>
     ''' A new print window is created on every print click and shown by the timer when the run ends.
     ''' </summary>
-    Dim yjn As frmPRINT
+    Dim frm인쇄 As frmPRINT
     ''' <summary>
     ''' Fills the branch list and wires the head-office/branch radio buttons and tab during Load.
     ''' </summary>
-    Dim yjo As C지점고정
+    Dim x지점고정 As C지점고정
 
 #Region " Windows Form Designer generated code "
 
@@ -58,11 +58,11 @@ Partial Public Class ITEMLISTpr
         msg += util.StrIF(ck소계만출력.Checked, "I", "N")
         msg += util.StrIF(ck재고일자적용.Checked, "I", "N")
         ' Skips the config write when no option changed since load.
-        If yjm <> msg Then
+        If s출력조건 <> msg Then
             util.cfg(yjk, msg)
         End If
         ' Stops a print still running so the thread does not outlive the form.
-        If Not yiq Is Nothing Then yiq.Abort()
+        If Not th재고보고서 Is Nothing Then th재고보고서.Abort()
     End Sub
     Private Sub ITEMLISTpr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KeyPreview = True   '//ENTER KEY
@@ -90,26 +90,26 @@ Partial Public Class ITEMLISTpr
 
         ' An empty saved value falls back to yjl, so the positional reads below always use one of
         ' the two strings.
-        yjm = util.cfgRead(yjk, yjl, "")
-        If yjm = "" Then yjm = yjl
-        ck소계.Checked = util.BooIF(SUBS(yjm, 1, 1) = "I", True, False)
-        ck재고없는품목출력.Checked = util.BooIF(SUBS(yjm, 2, 1) = "I", True, False)
-        ck마이너스재고포함.Checked = util.BooIF(SUBS(yjm, 3, 1) = "I", True, False)
-        ck이름없는.Checked = util.BooIF(SUBS(yjm, 4, 1) = "I", True, False)
-        ck제외.Checked = util.BooIF(SUBS(yjm, 5, 1) = "I", True, False)
-        ck099자유품목제외.Checked = util.BooIF(SUBS(yjm, 6, 1) = "I", True, False)
-        ck미등록품목출력.Checked = util.BooIF(SUBS(yjm, 7, 1) = "I", True, False)
+        s출력조건 = util.cfgRead(yjk, yjl, "")
+        If s출력조건 = "" Then s출력조건 = yjl
+        ck소계.Checked = util.BooIF(SUBS(s출력조건, 1, 1) = "I", True, False)
+        ck재고없는품목출력.Checked = util.BooIF(SUBS(s출력조건, 2, 1) = "I", True, False)
+        ck마이너스재고포함.Checked = util.BooIF(SUBS(s출력조건, 3, 1) = "I", True, False)
+        ck이름없는.Checked = util.BooIF(SUBS(s출력조건, 4, 1) = "I", True, False)
+        ck제외.Checked = util.BooIF(SUBS(s출력조건, 5, 1) = "I", True, False)
+        ck099자유품목제외.Checked = util.BooIF(SUBS(s출력조건, 6, 1) = "I", True, False)
+        ck미등록품목출력.Checked = util.BooIF(SUBS(s출력조건, 7, 1) = "I", True, False)
         ' Val turns the two characters into the index, e.g. "03" gives 3.
-        cb품목정렬.SelectedIndex = CInt(Val(SUBS(yjm, 8, 2)))
-        ck소계만출력.Checked = util.BooIF(SUBS(yjm, 10, 1) = "I", True, False)
-        ck재고일자적용.Checked = util.BooIF(SUBS(yjm, 11, 1) = "I", True, False)
+        cb품목정렬.SelectedIndex = CInt(Val(SUBS(s출력조건, 8, 2)))
+        ck소계만출력.Checked = util.BooIF(SUBS(s출력조건, 10, 1) = "I", True, False)
+        ck재고일자적용.Checked = util.BooIF(SUBS(s출력조건, 11, 1) = "I", True, False)
 
 
-        yjo.F지점준비(lst지점, rd본사, rd지점, rd본지점, Tab지점, gb본지점선택)
+        x지점고정.F지점준비(lst지점, rd본사, rd지점, rd본지점, Tab지점, gb본지점선택)
 
-        ' Setting a radio here fires rd재고보고서_CheckedChanged, which sets the window title and may rewrite yin; any
+        ' Setting a radio here fires rd재고보고서_CheckedChanged, which sets the window title and may rewrite n작업구분; any
         ' value other than 4 or 5 selects the shortage report.
-        Select Case yin
+        Select Case n작업구분
             Case 4 : rd재고보고서.Checked = True
             Case 5 : rd가격표.Checked = True
             Case Else : rd부족재고보고서.Checked = True
@@ -139,21 +139,21 @@ Partial Public Class ITEMLISTpr
     Private Sub Timer1_Tick(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
         F진행표시()
         Dim nowSEC As Integer = util.ToSECOND(Now)
-        ' Elapsed seconds since yit, e.g. a start at 36000 and a tick at 36075 shows 75 seconds.
-        Dim GapSEC As Integer = nowSEC - yit
+        ' Elapsed seconds since n시작초, e.g. a start at 36000 and a tick at 36075 shows 75 seconds.
+        Dim GapSEC As Integer = nowSEC - n시작초
         If GapSEC > 0 Then lbTIME.Text = util.ToTIME(GapSEC, False)
-        If yis Then
+        If is출력완료 Then
             F버튼설정(False)
             ' With output mode 0 the print window opens inside n메인폼 as an MDI child; otherwise it
             ' opens as a separate window.
-            If cfg숫자("출력", "모드", "") = 0 Then yjn.MdiParent = n메인폼
-            yjn.Show()
+            If cfg숫자("출력", "모드", "") = 0 Then frm인쇄.MdiParent = n메인폼
+            frm인쇄.Show()
         End If
     End Sub
     Private Sub F진행표시()
-        ' Updates only when a maximum is set and yir is not past it, e.g. yir 30 of 120 shows 25%.
-        If PBar1.Maximum > 0 And yir <= PBar1.Maximum Then
-            PBar1.Value = yir
+        ' Updates only when a maximum is set and n진행값 is not past it, e.g. n진행값 30 of 120 shows 25%.
+        If PBar1.Maximum > 0 And n진행값 <= PBar1.Maximum Then
+            PBar1.Value = n진행값
             lbPer.Text = util.ROUND((PBar1.Value / PBar1.Maximum) * 100, 1) & "%"
         End If
     End Sub
@@ -163,8 +163,8 @@ Partial Public Class ITEMLISTpr
     ''' </summary>
     Private Sub F버튼설정(ByVal a As Boolean)
         If cfg모드백업중복실행 Then Exit Sub
-        ' Clearing yis here keeps the next tick from showing the print window a second time.
-        yis = False
+        ' Clearing is출력완료 here keeps the next tick from showing the print window a second time.
+        is출력완료 = False
         Timer1.Enabled = a
         Tab지점.Enabled = Not a
         bt인쇄.Enabled = Not a
@@ -184,7 +184,7 @@ Partial Public Class ITEMLISTpr
 
         If a Then           '//진행중(인쇄중)
             ' Sets the start time that each tick measures elapsed time against.
-            yit = ToSECOND(Now)
+            n시작초 = ToSECOND(Now)
             bt종료.Text = "중단(&S)"
             lb안내.Text = "환경설정 > 새창모드(알림)에서 안내윈도우 설정 및 창이 팝업되지 않게할수 있습니다."
         Else
@@ -193,7 +193,7 @@ Partial Public Class ITEMLISTpr
             lb안내.Text = ""
         End If
         ' Resets the progress count to 0 and redraws the bar at once.
-        yir = Nothing
+        n진행값 = Nothing
         F진행표시()
 
     End Sub
@@ -220,29 +220,29 @@ Partial Public Class ITEMLISTpr
         ' A positive code keeps the selection and shows its name; otherwise the chosen code and
         ' name are cleared.
         If fARR(0) > 0 Then
-            yio = CInt(fARR(0))
-            yip = fARR(1)
+            n거래처코드 = CInt(fARR(0))
+            s거래처명 = fARR(1)
             tb거래처.Text = fARR(1)
         Else
-            yio = Nothing
-            yip = ""
+            n거래처코드 = Nothing
+            s거래처명 = ""
         End If
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
     ''' <summary>
-    ''' Maps the report radio to yin and the window title: 4 for stock, 5 for price list, 26 for
+    ''' Maps the report radio to n작업구분 and the window title: 4 for stock, 5 for price list, 26 for
     ''' shortage.
     ''' </summary>
     Private Sub rd재고보고서_CheckedChanged(ByVal a As Object, ByVal b As EventArgs) Handles rd재고보고서.CheckedChanged, rd가격표.CheckedChanged, rd부족재고보고서.CheckedChanged
         If rd재고보고서.Checked Then
             Text = "매장잔여유효기간 보고서"
-            yin = 4
+            n작업구분 = 4
         ElseIf rd가격표.Checked Then
             Text = "물건의 가격리스트"
-            yin = 5
+            n작업구분 = 5
         Else
             Text = "부족재고 보고서"
-            yin = 26
+            n작업구분 = 26
         End If
     End Sub
     Private Sub bt종료_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
@@ -252,7 +252,7 @@ Partial Public Class ITEMLISTpr
             Me.Close()
         Else
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            yiq.Abort()
+            th재고보고서.Abort()
             F버튼설정(False)
         End If
     End Sub
@@ -271,11 +271,11 @@ Partial Public Class ITEMLISTpr
         End If
         F버튼설정(True)
         '//새로운 폼생성(팝업창or내장형중: 선택사용)
-        yjn = New frmPRINT()
+        frm인쇄 = New frmPRINT()
         ' Registers the print window in al독립폼 together with an empty text.
-        al독립폼.Add(New Object() {yjn, ""}) '//사용하는 곳별로 다르게 text을 전달함
-        yiq = New System.Threading.Thread(AddressOf F재고보고서)
-        yiq.Start()
+        al독립폼.Add(New Object() {frm인쇄, ""}) '//사용하는 곳별로 다르게 text을 전달함
+        th재고보고서 = New System.Threading.Thread(AddressOf F재고보고서)
+        th재고보고서.Start()
 
     End Sub
 

@@ -3,12 +3,12 @@ Partial Public Class ITEMLISTpr
 
     ''' <summary>
     ''' nWORK is the report's form number (4 stock report, 5 price list, 26 shortage report): Load
-    ''' checks the matching radio from yin, and the layout dialog opens on milStart.
+    ''' checks the matching radio from n작업구분, and the layout dialog opens on milStart.
     ''' </summary>
     Public Sub New(ByVal nWORK As Integer)
         MyBase.New()
         InitializeComponent()
-        yin = nWORK
+        n작업구분 = nWORK
         milStart = nWORK
     End Sub
 

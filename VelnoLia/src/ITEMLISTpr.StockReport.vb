@@ -5,11 +5,11 @@ Partial Public Class ITEMLISTpr
     ''' <summary>
     ''' Builds the stock report sheet. It first resolves the branch selection and the column layout,
     ''' then loads the item rows and separate stock tables over one OleDb connection: head-office
-    ''' stock into yiw, branch stock into yix, box stock into yiy, and supplier prices plus a second
-    ''' head-office set into yjb and yja. Each item row is matched to those tables by itemid through
+    ''' stock into dt본사재고, branch stock into dt매장재고, box stock into dt박스재고, and supplier prices plus a second
+    ''' head-office set into dt발가 and dt본사현재고. Each item row is matched to those tables by itemid through
     ''' sorted DataView lookups to total its quantities. The item is then filtered by the checkbox
     ''' options and written column by column, following the layout codes held in vxitemddd. Rows
-    ''' flagged in 삭제체크P are removed, totals are added by P합계표시, and yis is set only when the run
+    ''' flagged in 삭제체크P are removed, totals are added by P합계표시, and is출력완료 is set only when the run
     ''' reaches its end with rows left.
     ''' </summary>
     Private Sub F재고보고서()
@@ -21,65 +21,65 @@ Partial Public Class ITEMLISTpr
         ' write after the Select is skipped; it is set back to False straight after that check.
         Dim xsql As String, vxap0i As Object, xbigo As Boolean, nu As Boolean
 
-        ' yiu is tested straight after this call. A value of -1 ends the report with the cursor
-        ' restored and the buttons reset, before any connection is opened. Later code reads yiu as
+        ' n지점구분 is tested straight after this call. A value of -1 ends the report with the cursor
+        ' restored and the buttons reset, before any connection is opened. Later code reads n지점구분 as
         ' 1 (head office), 2 (branches) or 3 (both).
-        yiv = yjo.JIGARR만들기(lst지점, yiu, rd본사.Checked, rd지점.Checked, False)
-        If yiu = -1 Then
+        a지점목록 = x지점고정.JIGARR만들기(lst지점, n지점구분, rd본사.Checked, rd지점.Checked, False)
+        If n지점구분 = -1 Then
             Me.Cursor = Cursors.Arrow
             F버튼설정(False)
             Exit Sub
         End If
 
-        ' yjd is the layout table for report kind yin. Row 0 column 0 holds the default layout
+        ' a보고서양식 is the layout table for report kind n작업구분. Row 0 column 0 holds the default layout
         ' string; rows from 1 upward describe selectable columns, with column 1 the heading,
         ' column 2 the case code, and columns 4 and 5 copied into spFIELD.
-        yjd = FreeFormUtil.F004_재고보고서(yin)
+        a보고서양식 = FreeFormUtil.F004_재고보고서(n작업구분)
 
         Dim xjiggu As Decimal, xjigjuu As Decimal, xjigjus As Decimal, xjigggse As Decimal, xjigjuse As Decimal
         Dim xitemaddr As String, xbigyo As Boolean, xbigyo1 As Boolean
         Dim vxap0 As Integer, i As Integer, xcol As Integer, xc As Integer, xi As Integer
-        ' Rows 1 to xprintdd mirror the chosen yjd rows: index 0 is the zero-based source row, 1
+        ' Rows 1 to xprintdd mirror the chosen a보고서양식 rows: index 0 is the zero-based source row, 1
         ' the heading, 2 the case code, 4 the format and 5 the spFIELD column-2 entry. Row 0 and
         ' index 3 are not filled here.
-        Dim vxitemddd(yjd.GetUpperBound(0), 5) As Object          '변환된 포맷을 배열로 만들어서 프로그램 코딩 처리용
-        ' yin 4 and 5 choose their own window title, config section names (yjg, yji) and font
-        ' default; every other yin uses the branch-style names. yjf serves both as the config key
+        Dim vxitemddd(a보고서양식.GetUpperBound(0), 5) As Object          '변환된 포맷을 배열로 만들어서 프로그램 코딩 처리용
+        ' n작업구분 4 and 5 choose their own window title, config section names (s제목설정키, s폭디폴트) and font
+        ' default; every other n작업구분 uses the branch-style names. s보고서명 serves both as the config key
         ' for the saved layout and as the key for F항목변경값불러오기.
-        If yin = 4 Then
+        If n작업구분 = 4 Then
             Me.Text = "[콜센타]" & DECLAR.JIGO
-            yjf = "[콜센타]" & DECLAR.JIGO & " 내역"
-            yjg = "콜센타"
-            yji = "콜센타바코드"
-            yjj = util.ASPACE("  매출P", 20) + "Event"
-        ElseIf yin = 5 Then
+            s보고서명 = "[콜센타]" & DECLAR.JIGO & " 내역"
+            s제목설정키 = "콜센타"
+            s폭디폴트 = "콜센타바코드"
+            s폰트디폴트 = util.ASPACE("  매출P", 20) + "Event"
+        ElseIf n작업구분 = 5 Then
             Me.Text = "[흑자점]" & DECLAR.JIGO
-            yjf = "[흑자점]" & DECLAR.JIGO & " 내역"
-            yjg = "흑자점"
-            yji = "흑자점바코드"
-            yjj = util.ASPACE("  매출P", 20) + "Event"
+            s보고서명 = "[흑자점]" & DECLAR.JIGO & " 내역"
+            s제목설정키 = "흑자점"
+            s폭디폴트 = "흑자점바코드"
+            s폰트디폴트 = util.ASPACE("  매출P", 20) + "Event"
         Else
             Me.Text = DECLAR.JIGO
-            yjf = "지점별_" & DECLAR.JIGO & " 내역"
-            yjg = "본사지점"
-            yji = "바코드"
-            yjj = util.ASPACE("  매출P", 20) + DECLAR.EAKIND
+            s보고서명 = "지점별_" & DECLAR.JIGO & " 내역"
+            s제목설정키 = "본사지점"
+            s폭디폴트 = "바코드"
+            s폰트디폴트 = util.ASPACE("  매출P", 20) + DECLAR.EAKIND
         End If
 
         ' The layout string keeps the column count in its first two characters, followed by one
-        ' three-digit yjd row number per column starting at position 4. For example, "03001005012"
-        ' gives 3 columns taken from yjd rows 1, 5 and 12.
-        Dim output As String = yjf
-        Dim dos As String = util.cfgRead(output, yjd(0, 0), "")
+        ' three-digit a보고서양식 row number per column starting at position 4. For example, "03001005012"
+        ' gives 3 columns taken from a보고서양식 rows 1, 5 and 12.
+        Dim output As String = s보고서명
+        Dim dos As String = util.cfgRead(output, a보고서양식(0, 0), "")
         ' The saved layout is ignored in 결산 mode, or when its leading count reads as zero; the
-        ' default layout in yjd(0,0) is used instead.
+        ' default layout in a보고서양식(0,0) is used instead.
         If (config.MAINWORK = "결산" Or util.drVAL(util.SUBS(dos, 1, 2), True) = 0) Then
-            dos = yjd(0, 0)
+            dos = a보고서양식(0, 0)
         End If
         Dim xprintdd As Integer = CInt(util.drVAL(util.SUBS(dos, 1, 2), True))
-        ' CHK_FORM checks the count against yjd's upper bound and the layout string; a failed
+        ' CHK_FORM checks the count against a보고서양식's upper bound and the layout string; a failed
         ' check stops the report before anything is built.
-        If FreeFormUtil.CHK_FORM(xprintdd, yjd.GetUpperBound(0), dos, "") = False Then
+        If FreeFormUtil.CHK_FORM(xprintdd, a보고서양식.GetUpperBound(0), dos, "") = False Then
             Me.Cursor = Cursors.Arrow
             F버튼설정(False)
             Exit Sub
@@ -90,54 +90,54 @@ Partial Public Class ITEMLISTpr
         For i = 1 To xprintdd
             xcol = CInt(util.drVAL(util.SUBS(dos, (i - 1) * 3 + 4, 3), True))
             vxitemddd(i, 0) = xcol - 1
-            vxitemddd(i, 1) = yjd(xcol, 1)
+            vxitemddd(i, 1) = a보고서양식(xcol, 1)
             ' When a row has no case code, its heading is used as the code, so the Select Case
             ' below matches on the heading text.
-            vxitemddd(i, 2) = util.StrIF(yjd(xcol, 2) = "", yjd(xcol, 1), yjd(xcol, 2))    '추가한다
-            vxitemddd(i, 4) = yjd(xcol, 4)
-            vxitemddd(i, 5) = yjd(xcol, 5)
+            vxitemddd(i, 2) = util.StrIF(a보고서양식(xcol, 2) = "", a보고서양식(xcol, 1), a보고서양식(xcol, 2))    '추가한다
+            vxitemddd(i, 4) = a보고서양식(xcol, 4)
+            vxitemddd(i, 5) = a보고서양식(xcol, 5)
         Next
 
 
         ' The print form is added to config.al독립폼 with an empty companion value before it is set
         ' up.
-        yjn = New frmPRINT
-        config.al독립폼.Add(New Object() {yjn, ""})
+        frm인쇄 = New frmPRINT
+        config.al독립폼.Add(New Object() {frm인쇄, ""})
         ' spFIELD has one row per report column and five entries per row. The first column's entry
         ' 1 is always left empty whatever its layout format, and entry 3 is not set here.
-        yjn.spFIELD = New String(xprintdd - 1, 4) {}
+        frm인쇄.spFIELD = New String(xprintdd - 1, 4) {}
         For i = 1 To xprintdd
-            yjn.spFIELD(i - 1, 0) = vxitemddd(i, 1)
+            frm인쇄.spFIELD(i - 1, 0) = vxitemddd(i, 1)
             If i = 1 Then
-                yjn.spFIELD(i - 1, 1) = ""
+                frm인쇄.spFIELD(i - 1, 1) = ""
             Else
-                yjn.spFIELD(i - 1, 1) = vxitemddd(i, 4)
+                frm인쇄.spFIELD(i - 1, 1) = vxitemddd(i, 4)
             End If
-            yjn.spFIELD(i - 1, 2) = vxitemddd(i, 5)
-            yjn.spFIELD(i - 1, 4) = vxitemddd(i, 0)
+            frm인쇄.spFIELD(i - 1, 2) = vxitemddd(i, 5)
+            frm인쇄.spFIELD(i - 1, 4) = vxitemddd(i, 0)
         Next
 
 
-        yjn.F항목변경값불러오기(yjf, 0)
+        frm인쇄.F항목변경값불러오기(s보고서명, 0)
         ' spEXTEND passes named settings to the print form as name/value pairs.
-        yjn.spEXTEND = New String(,) {{"__합계값컬럼지정", ""}, {"내역확대변경", 0}}
+        frm인쇄.spEXTEND = New String(,) {{"__합계값컬럼지정", ""}, {"내역확대변경", 0}}
 
-        ' The window title comes from the yjg config section when one is set. Otherwise it is this
+        ' The window title comes from the s제목설정키 config section when one is set. Otherwise it is this
         ' form's title passed through STRT to drop 재고.
-        If util.cfgRead(yjg, "", "") <> "" Then
-            yjn.Text = util.TRIM(util.cfgRead(yjg, "", ""))
+        If util.cfgRead(s제목설정키, "", "") <> "" Then
+            frm인쇄.Text = util.TRIM(util.cfgRead(s제목설정키, "", ""))
         Else
-            yjn.Text = util.STRT(Me.Text, "재고", "")
+            frm인쇄.Text = util.STRT(Me.Text, "재고", "")
         End If
 
-        yjn.Title = yjn.Text
-        ' yji and yjj were chosen by yin above and act as the width and font defaults of the print
+        frm인쇄.Title = frm인쇄.Text
+        ' s폭디폴트 and s폰트디폴트 were chosen by n작업구분 above and act as the width and font defaults of the print
         ' form.
-        yjn.c환경폭디폴트 = yji            '보고서 폭 결정 case
-        yjn.c환경폰트디폴트 = yjj        '글자 폰트 크기
+        frm인쇄.c환경폭디폴트 = s폭디폴트            '보고서 폭 결정 case
+        frm인쇄.c환경폰트디폴트 = s폰트디폴트        '글자 폰트 크기
         ' fp정의 is called before any pos lookup below, since every column position is later found
-        ' through yjn.pos and yjn.pos체크.
-        yjn.fp정의(True, True)
+        ' through frm인쇄.pos and frm인쇄.pos체크.
+        frm인쇄.fp정의(True, True)
         ' NTXITEM turns the sort choice and range into four strings: the select field list, the
         ' ordering/label text, a condition carrying " order by ", and a value text used in the
         ' subtitle.
@@ -164,11 +164,11 @@ Partial Public Class ITEMLISTpr
         End If
 
         ' The subtitle has three lines: a current-time or stock-date prefix with the branch name
-        ' text, the sort range description, and yip.
+        ' text, the sort range description, and s거래처명.
         If ck재고일자적용.Checked = False Then
-            yjn.SubTitle = New String() {"현재시점의" & ItemUT.JIG_NAME_PR(yiu, yiv), MainUt.P정렬범위(vxtempvalueAET1, tb품목시작범위.Text, tb품목끝범위.Text, True, True), yip}
+            frm인쇄.SubTitle = New String() {"현재시점의" & ItemUT.JIG_NAME_PR(n지점구분, a지점목록), MainUt.P정렬범위(vxtempvalueAET1, tb품목시작범위.Text, tb품목끝범위.Text, True, True), s거래처명}
         Else
-            yjn.SubTitle = New String() {util.DTOC4(dt재고일자.Value, False) & "의" & ItemUT.JIG_NAME_PR(yiu, yiv), MainUt.P정렬범위(vxtempvalueAET1, tb품목시작범위.Text, tb품목끝범위.Text, True, True), yip}
+            frm인쇄.SubTitle = New String() {util.DTOC4(dt재고일자.Value, False) & "의" & ItemUT.JIG_NAME_PR(n지점구분, a지점목록), MainUt.P정렬범위(vxtempvalueAET1, tb품목시작범위.Text, tb품목끝범위.Text, True, True), s거래처명}
         End If
 
 
@@ -186,7 +186,7 @@ Partial Public Class ITEMLISTpr
         ' column exists. It is sorted by itemid so that Find works later. Otherwise xitemdbdt
         ' stays empty and the book-quantity override in the loop never runs.
         If config.XDB = "사이닉스" Then
-            If yjn.pos("매출P", False) > -1 Then
+            If frm인쇄.pos("매출P", False) > -1 Then
                 Try
                     xsql = F이동이력CASE_상품이력SQL(dt재고일자.Value)
                     xadpt = New OleDb.OleDbDataAdapter(xsql, xconn)
@@ -233,10 +233,10 @@ Partial Public Class ITEMLISTpr
 
 
         ' The selected branch values are joined with commas for the SQL IN list and for the price
-        ' lookups; yiv {"3","7"} gives "3,7" after the trailing comma is cut.
+        ' lookups; a지점목록 {"3","7"} gives "3,7" after the trailing comma is cut.
         Dim xjigumjongstr As String = ""
-        For i = 0 To yiv.Length - 1
-            xjigumjongstr += yiv(i) & ","
+        For i = 0 To a지점목록.Length - 1
+            xjigumjongstr += a지점목록(i) & ","
         Next i
         xjigumjongstr = util.drLEFT(xjigumjongstr, (xjigumjongstr.Length - 1))
 
@@ -247,16 +247,16 @@ Partial Public Class ITEMLISTpr
             xworkgogstr = util.drLEFT(util.DTOC(dt재고일자.Value, False, 0), 2)
         End If
 
-        ' Head-office stock goes into yiw. yiu 2 skips the calculation and leaves yiw empty, and
-        ' the loop reads yiw only when yiu is 1 or 3.
-        yiw = New DataTable
-        Dim x본사재고 As New C본사재고(yiw)
-        If yiu <> 2 Then
+        ' Head-office stock goes into dt본사재고. n지점구분 2 skips the calculation and leaves dt본사재고 empty, and
+        ' the loop reads dt본사재고 only when n지점구분 is 1 or 3.
+        dt본사재고 = New DataTable
+        Dim x본사재고 As New C본사재고(dt본사재고)
+        If n지점구분 <> 2 Then
             If ck재고일자적용.Checked = True Then x본사재고.ddate조건 = util.DTOC(dt재고일자.Value, False, 0)
             x본사재고.F본사현재고산출(xconn)
         End If
 
-        If yiu = 2 Or yiu = 3 Then
+        If n지점구분 = 2 Or n지점구분 = 3 Then
             If ck재고일자적용.Checked = True Then
                 ' If no table for the stock date's period is listed in config.x전체테이블, the period
                 ' falls back to the clock date's, so the query always names a listed period.
@@ -264,53 +264,53 @@ Partial Public Class ITEMLISTpr
                 If xbigyo1 = False Then xworkgogstr = util.drLEFT(util.DTOC(config.x가상시계, False, 0), 2)
             End If
             ' Only 바코드 and ITEM are selected here. The sal_in1, sal_sal1, sal_sum1 and sal_set1
-            ' columns that the loop reads from yix are supplied by F지점현재고산출 on the same table.
+            ' columns that the loop reads from dt매장재고 are supplied by F지점현재고산출 on the same table.
             xadpt = New OleDb.OleDbDataAdapter("select 바코드,ITEM " & " from " & DECLAR.지정단가 & xworkgogstr &
                                                " where  item in (" & xjigumjongstr & ")", xconn)
-            yix = New DataTable
-            xadpt.Fill(yix)
-            Dim svsvtemp As New C매장재고(yix)
+            dt매장재고 = New DataTable
+            xadpt.Fill(dt매장재고)
+            Dim svsvtemp As New C매장재고(dt매장재고)
             If ck재고일자적용.Checked = True Then svsvtemp.ddate조건 = util.DTOC(dt재고일자.Value, False, 0)
             svsvtemp.F지점현재고산출(xconn, xjigumjongstr)
         End If
         ' Box stock is used only when cfgFJUNINP5 is 5. Carried-over stock is loaded first, then
-        ' slips are applied, both into yiy with the optional date limit.
+        ' slips are applied, both into dt박스재고 with the optional date limit.
         If config.cfgFJUNINP5 = 5 Then
-            yiy = New DataTable
-            Dim x박스재고 As New C박스재고(yiy, yiu, yiv)
+            dt박스재고 = New DataTable
+            Dim x박스재고 As New C박스재고(dt박스재고, n지점구분, a지점목록)
             If ck재고일자적용.Checked = True Then x박스재고.ddate조건 = util.DTOC(dt재고일자.Value, False, 0)   '재고일자 조건에 따라 일자조건 부여
             x박스재고.new이월재고호출(xconn)
             x박스재고.new재고전표처리(xconn)
-            yiy.DefaultView.Sort = "바코드"
+            dt박스재고.DefaultView.Sort = "바코드"
         End If
-        ' Supplier prices (발가, 매입p1) and a second head-office stock set (yja through yiz) are
+        ' Supplier prices (발가, 매입p1) and a second head-office stock set (dt본사현재고 through x본사현재고) are
         ' loaded only when a 매출P or 발주P column exists. The 매출단위 case looks up both by itemid.
-        If yjn.pos("매출P", False) > -1 Or yjn.pos("발주P", False) > -1 Then
+        If frm인쇄.pos("매출P", False) > -1 Or frm인쇄.pos("발주P", False) > -1 Then
             xsql = "select itemid, 매출p1 as 발가, 발주p as 매입p1 from 거래처물품 where greaterthan(전표번호,0) order by itemid desc"
-            yjb = New DataTable
+            dt발가 = New DataTable
             xadpt = New OleDb.OleDbDataAdapter(xsql, xconn)
-            xadpt.Fill(yjb)
-            yjb.DefaultView.Sort = "itemid desc"
+            xadpt.Fill(dt발가)
+            dt발가.DefaultView.Sort = "itemid desc"
 
-            yja = New DataTable
-            yiz = New C본사재고(yja)
-            If ck재고일자적용.Checked = True Then yiz.ddate조건 = util.DTOC(dt재고일자.Value, False, 0)
-            yiz.F본사현재고산출(xconn)
+            dt본사현재고 = New DataTable
+            x본사현재고 = New C본사재고(dt본사현재고)
+            If ck재고일자적용.Checked = True Then x본사현재고.ddate조건 = util.DTOC(dt재고일자.Value, False, 0)
+            x본사현재고.F본사현재고산출(xconn)
         End If
 
         ' xoksaleimposible is passed to the ItemUT price calls and checked after each one; when
         ' set, the row is flagged in 삭제체크P and that cell is blanked.
         Dim xoksaleimposible As Boolean = False
         PBar1.Maximum = itemdata.Rows.Count
-        yir = 0
+        n진행값 = 0
         Me.Cursor = Cursors.Arrow
         ' The sheet gets one row per item in advance and is trimmed to the written count after the
         ' loop.
-        yjn.fpS.RowCount = itemdata.Rows.Count
+        frm인쇄.fpS.RowCount = itemdata.Rows.Count
         Dim i_s As Integer = -1
-        ' yix must be sorted by item so that Find returns the first row of an item and the forward
+        ' dt매장재고 must be sorted by item so that Find returns the first row of an item and the forward
         ' scan in the loop meets all of that item's rows together.
-        If yiu = 2 Or yiu = 3 Then yix.DefaultView.Sort = "item asc"
+        If n지점구분 = 2 Or n지점구분 = 3 Then dt매장재고.DefaultView.Sort = "item asc"
 
         Dim xjchr As Integer, xsaleprc As Decimal, xsalega As Decimal, xjison As Decimal
         Dim pos발수량 As Decimal, pos출수량 As Decimal, X본사입고재고 As Decimal, X본사출고재고 As Decimal
@@ -322,7 +322,7 @@ Partial Public Class ITEMLISTpr
         ' Each pass handles one item: it gathers quantities, applies the filters, and writes one
         ' sheet row if the item passes.
         For vxap0 = 0 To itemdata.Rows.Count - 1
-            yir += 1
+            n진행값 += 1
             With itemdv.Item(vxap0)
                 xjchr = CInt(.Item("itemid"))
                 ' All per-item totals are reset here, because the branch and box steps below add
@@ -336,13 +336,13 @@ Partial Public Class ITEMLISTpr
                 X본사출고재고 = 0
                 xsineungsaleprc = 0
                 xtsinebunyamaeip = 0
-                ' yiu 1 or 3: book (xjison) and branch-out (xsalega) come from the item row's in1
-                ' and in2. Head-office in, out and stock (xsaleprc) come from the yiw row matched
+                ' n지점구분 1 or 3: book (xjison) and branch-out (xsalega) come from the item row's in1
+                ' and in2. Head-office in, out and stock (xsaleprc) come from the dt본사재고 row matched
                 ' by itemid; with no match they stay 0.
-                If yiu = 1 Or yiu = 3 Then
+                If n지점구분 = 1 Or n지점구분 = 3 Then
                     xjison = CDec(.Item("in1"))
                     xsalega = CDec(.Item("in2"))
-                    Dim ivwjr = yiw.DefaultView
+                    Dim ivwjr = dt본사재고.DefaultView
                     xc = ivwjr.Find(xjchr)
                     If xc > -1 Then
                         X본사입고재고 = util.NullToNum(ivwjr(xc).Item("b_in1"))
@@ -350,17 +350,17 @@ Partial Public Class ITEMLISTpr
                         xsaleprc = CDec(ivwjr(xc).Item("b_sum1"))
                     End If
                 End If
-                ' yiu 2 or 3 adds branch rows for this item, counting only rows whose 바코드 is in
-                ' yiv. With rows (5,"3"), (5,"7"), (6,"3") and yiv {"3"}, item 5 adds only the
-                ' first row, and the scan stops at item 6. Under yiu 3 these add onto the
+                ' n지점구분 2 or 3 adds branch rows for this item, counting only rows whose 바코드 is in
+                ' a지점목록. With rows (5,"3"), (5,"7"), (6,"3") and a지점목록 {"3"}, item 5 adds only the
+                ' first row, and the scan stops at item 6. Under n지점구분 3 these add onto the
                 ' head-office figures.
-                If yiu = 2 Or yiu = 3 Then
-                    Dim ivws2 = yix.DefaultView
+                If n지점구분 = 2 Or n지점구분 = 3 Then
+                    Dim ivws2 = dt매장재고.DefaultView
                     xc = ivws2.Find(xjchr)
                     If xc > -1 Then
                         For xi = xc To ivws2.Count - 1
                             If Not ivws2(xi).Item("item") = xjchr Then Exit For
-                            If Array.IndexOf(yiv, ivws2(xi).Item("바코드")) > -1 Then
+                            If Array.IndexOf(a지점목록, ivws2(xi).Item("바코드")) > -1 Then
                                 X본사입고재고 += util.NullToNum(ivws2(xi).Item("sal_in1"))
                                 xsaleprc += util.NullToNum(ivws2(xi).Item("sal_sal1"))
                                 xjison += util.NullToNum(ivws2(xi).Item("sal_sum1"))
@@ -369,21 +369,21 @@ Partial Public Class ITEMLISTpr
                         Next
                     End If
                 End If
-                ' Box rows count toward in/out quantities by yiu: 1 takes rows with 구분자 0, 2 takes
+                ' Box rows count toward in/out quantities by n지점구분: 1 takes rows with 구분자 0, 2 takes
                 ' rows from selected branches, 3 takes either.
                 If config.cfgFJUNINP5 = 5 Then
-                    Dim ivwdsz = yiy.DefaultView
+                    Dim ivwdsz = dt박스재고.DefaultView
                     xc = ivwdsz.Find(xjchr)
                     If xc > -1 Then
                         For xi = xc To ivwdsz.Count - 1
                             If Not ivwdsz(xi).Item("item") = xjchr Then Exit For
-                            Select Case yiu
+                            Select Case n지점구분
                                 Case 1
                                     xbigo = util.BooIF(ivwdsz(xi).Item("구분자") = 0, True, False)
                                 Case 2
-                                    xbigo = util.BooIF(Array.IndexOf(yiv, ivwdsz(xi).Item("바코드")) > -1, True, False)
+                                    xbigo = util.BooIF(Array.IndexOf(a지점목록, ivwdsz(xi).Item("바코드")) > -1, True, False)
                                 Case 3
-                                    xbigo = util.BooIF(ivwdsz(xi).Item("구분자") = 0 Or Array.IndexOf(yiv, ivwdsz(xi).Item("바코드")) > -1, True, False)
+                                    xbigo = util.BooIF(ivwdsz(xi).Item("구분자") = 0 Or Array.IndexOf(a지점목록, ivwdsz(xi).Item("바코드")) > -1, True, False)
                             End Select
                             If xbigo = True Then
                                 pos발수량 += util.NullToNum(ivwdsz(xi).Item("in1"))
@@ -402,7 +402,7 @@ Partial Public Class ITEMLISTpr
                 ' When history was loaded, its 매출p1 for the item replaces the book quantity
                 ' gathered above.
                 If xitemdbdt.Rows.Count > 0 Then
-                    If yjn.pos("매출P", False) > -1 Then
+                    If frm인쇄.pos("매출P", False) > -1 Then
                         xc = xitemdbdt.DefaultView.Find(xjchr)
                         If xc > -1 Then
                             xjison = CDec(xitemdbdt.DefaultView.Item(xc).Item("매출p1"))
@@ -418,7 +418,7 @@ Partial Public Class ITEMLISTpr
                 End If
                 If xbigyo = True Then
                     ' Report kind 26 keeps only items whose book quantity is above stock.
-                    If yin = 26 Then
+                    If n작업구분 = 26 Then
                         If xjison <= xsaleprc Then xbigyo = False
                     End If
                 End If
@@ -461,20 +461,20 @@ Partial Public Class ITEMLISTpr
                 ' Special prices are fetched only when their columns exist. With 미등록품목출력
                 ' unchecked, a zero 실매출단가 or a zero 매출마진 value drops the item.
                 If xbigyo = True Then
-                    If (yjn.pos체크("실매출단가P", True) > -1) Or
-                       (yjn.pos체크("매출마진P", True) > -1) Then
-                        avxv = ItemUT.P특별단가(xconn, xjchr, yio, xoksaleimposible)
+                    If (frm인쇄.pos체크("실매출단가P", True) > -1) Or
+                       (frm인쇄.pos체크("매출마진P", True) > -1) Then
+                        avxv = ItemUT.P특별단가(xconn, xjchr, n거래처코드, xoksaleimposible)
                         xsineungsaleprc = avxv(0)
                         xtsinebunyamaeip = avxv(1)
                         If ck미등록품목출력.Checked = False Then
-                            If yjn.pos체크("실매출단가P", True) <> -1 Then
+                            If frm인쇄.pos체크("실매출단가P", True) <> -1 Then
                                 If xsineungsaleprc = 0 Then
                                     xbigyo = False
                                 Else
                                     xbigyo = True
                                 End If
                             End If
-                            If yjn.pos체크("매출마진P", True) <> -1 Then
+                            If frm인쇄.pos체크("매출마진P", True) <> -1 Then
                                 If xtsinebunyamaeip = 0 Then
                                     xbigyo = False
                                 End If
@@ -494,9 +494,9 @@ Partial Public Class ITEMLISTpr
                     End If
                     ' The first column shows the sort field's value, cut to tb소계 characters when
                     ' that is positive. With tb소계 2, "AB123" becomes "AB".
-                    yjn.fpS.Cells(i_s, yjn.pos("번호_명칭", True)).Text = util.StrIF(tb소계.Text <= 0, xitemaddr, util.drLEFT(xitemaddr, CInt(tb소계.Text)))
+                    frm인쇄.fpS.Cells(i_s, frm인쇄.pos("번호_명칭", True)).Text = util.StrIF(tb소계.Text <= 0, xitemaddr, util.drLEFT(xitemaddr, CInt(tb소계.Text)))
 
-                    yjn.fpS.Cells(i_s, yjn.pos("공란P", True)).Value = 0
+                    frm인쇄.fpS.Cells(i_s, frm인쇄.pos("공란P", True)).Value = 0
                     ' 본사입출고 is head-office in quantity minus out quantity.
                     xjigggse = X본사입고재고 - X본사출고재고
                     ' Available stock is book minus stock, floored at zero; book 10 with stock 12
@@ -552,7 +552,7 @@ Partial Public Class ITEMLISTpr
                                 Case "소비자가"
                                     nu = True
                                     vxap0i = util.NullToNum(.Item("ec2"))
-                                    yjn.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, config.xxPICEA, "원", -1, -1)
+                                    frm인쇄.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, config.xxPICEA, "원", -1, -1)
                                 ' Total units start from stock. When 소요량 is positive, box count
                                 ' times 소요량 is added; otherwise stock is multiplied by 발가 and box
                                 ' count is added. Stock 7, 소요량 12, box 2 gives 31; 발가 3 instead
@@ -565,10 +565,10 @@ Partial Public Class ITEMLISTpr
                                     xboxprd = Convert.ToInt32(util.NullToNum(.Item("box입수량")))
                                     ' Both lookups are keyed by the item's itemid;
                                     ' when no match is found, the box count or 발가 stays 0.
-                                    xc = yja.DefaultView.Find(xjchr)
-                                    If xc > -1 Then xgograz = util.NullToNum(yja.DefaultView.Item(xc).Item("box"))
-                                    xc = yjb.DefaultView.Find(xjchr)
-                                    If xc > -1 Then xbosumke = Convert.ToInt32(util.NullToNum(yjb.DefaultView.Item(xc).Item("발가")))
+                                    xc = dt본사현재고.DefaultView.Find(xjchr)
+                                    If xc > -1 Then xgograz = util.NullToNum(dt본사현재고.DefaultView.Item(xc).Item("box"))
+                                    xc = dt발가.DefaultView.Find(xjchr)
+                                    If xc > -1 Then xbosumke = Convert.ToInt32(util.NullToNum(dt발가.DefaultView.Item(xc).Item("발가")))
                                     If xgogskf = 0 And xbosumke = 0 Then
                                         If vxitemddd(i, 2).ToString = "매출단위" Then
                                             vxap0i = cx총수량
@@ -652,19 +652,19 @@ Partial Public Class ITEMLISTpr
                                     vxap0i = xsalega
                                 Case "재고차이"
                                     vxap0i = xsaleprc - xsalega
-                                ' These cases write their own cell text and set nu. With yio 0,
+                                ' These cases write their own cell text and set nu. With n거래처코드 0,
                                 ' the cell is blank and the value is 0.
                                 Case "특별단가적용P", "특별소비자가P"
                                     nu = True
-                                    If yio = 0 Then
-                                        vxap0i = 0 : yjn.fpS.Cells(i_s, i - 1).Text = ""
+                                    If n거래처코드 = 0 Then
+                                        vxap0i = 0 : frm인쇄.fpS.Cells(i_s, i - 1).Text = ""
                                     Else
                                         If vxitemddd(i, 2) = "특별단가적용P" Then
                                             vxap0i = xsineungsaleprc
                                         Else
                                             vxap0i = xtsinebunyamaeip
                                         End If
-                                        yjn.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "", -1, -1)
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "", -1, -1)
                                     End If
                                 Case "매입전표단가", "예상매출금액"
                                     avxv = ItemUT.ITEMSUB(xconn, xjchr)
@@ -683,16 +683,16 @@ Partial Public Class ITEMLISTpr
                                     nu = True
                                     xczto = ""
 
-                                    vxap0i = ItemUT.F최종발수주가(xconn, xbaljuchk, xczto, xjchr, yio, xoksaleimposible, yjc, rd거래처, rd사원)
+                                    vxap0i = ItemUT.F최종발수주가(xconn, xbaljuchk, xczto, xjchr, n거래처코드, xoksaleimposible, yjc, rd거래처, rd사원)
 
                                     ' A disallowed price marks the row with -1 in 삭제체크P and blanks
                                     ' this cell; such rows are removed after the loop when 미등록품목출력
                                     ' is unchecked.
                                     If xoksaleimposible = True Then
-                                        yjn.fpS.Cells(i_s, yjn.pos("삭제체크P", True)).Value = -1
-                                        yjn.fpS.Cells(i_s, i - 1).Text = ""
+                                        frm인쇄.fpS.Cells(i_s, frm인쇄.pos("삭제체크P", True)).Value = -1
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = ""
                                     Else
-                                        yjn.fpS.Cells(i_s, i - 1).Text = xczto
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = xczto
                                     End If
 
                                 Case "매출단가", "매출단가P"
@@ -700,18 +700,18 @@ Partial Public Class ITEMLISTpr
                                     nu = True
                                     xczto = ""
 
-                                    ' The branch list is passed only when yiu is 2, so head-office
+                                    ' The branch list is passed only when n지점구분 is 2, so head-office
                                     ' and combined runs look up prices without a branch filter.
-                                    vxap0i = ItemUT.F최종매출가(xconn, xczto, xjchr, yio, xoksaleimposible, yjc, rd거래처, rd사원, util.StrIF(yiu = 2, xjigumjongstr, ""))
+                                    vxap0i = ItemUT.F최종매출가(xconn, xczto, xjchr, n거래처코드, xoksaleimposible, yjc, rd거래처, rd사원, util.StrIF(n지점구분 = 2, xjigumjongstr, ""))
 
                                     If xoksaleimposible = True Then
-                                        yjn.fpS.Cells(i_s, yjn.pos("삭제체크P", True)).Value = -1
-                                        yjn.fpS.Cells(i_s, i - 1).Text = ""
+                                        frm인쇄.fpS.Cells(i_s, frm인쇄.pos("삭제체크P", True)).Value = -1
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = ""
                                     Else
                                         If vxitemddd(i, 2).ToString = "소비자가" Then
-                                            yjn.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "원", -1, -1)
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "원", -1, -1)
                                         Else
-                                            yjn.fpS.Cells(i_s, i - 1).Text = xczto
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = xczto
                                         End If
                                     End If
                                 Case "매입단가", "매입단가P"
@@ -721,16 +721,16 @@ Partial Public Class ITEMLISTpr
 
                                     ' The purchase price text comes back in xjichultAssso and is
                                     ' shown in place of the returned value.
-                                    vxap0i = ItemUT.F최종매입가(xconn, xjichultAssso, xjchr, yio, xoksaleimposible, yjc, rd거래처, rd사원, util.StrIF(yiu = 2, xjigumjongstr, ""))
+                                    vxap0i = ItemUT.F최종매입가(xconn, xjichultAssso, xjchr, n거래처코드, xoksaleimposible, yjc, rd거래처, rd사원, util.StrIF(n지점구분 = 2, xjigumjongstr, ""))
 
                                     If xoksaleimposible = True Then
-                                        yjn.fpS.Cells(i_s, yjn.pos("삭제체크P", True)).Value = -1
-                                        yjn.fpS.Cells(i_s, i - 1).Text = ""
+                                        frm인쇄.fpS.Cells(i_s, frm인쇄.pos("삭제체크P", True)).Value = -1
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = ""
                                     Else
                                         If vxitemddd(i, 2).ToString = "소비자가" Then
-                                            yjn.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "원", -1, -1)
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "원", -1, -1)
                                         Else
-                                            yjn.fpS.Cells(i_s, i - 1).Text = xjichultAssso
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = xjichultAssso
                                         End If
                                     End If
                                 Case "이동일P"
@@ -740,15 +740,15 @@ Partial Public Class ITEMLISTpr
 
                                     ' The last movement date text comes back in xacctday and is
                                     ' written as the cell text.
-                                    vxap0i = ItemUT.F최종이동일(xconn, xacctday, xjchr, yio, xoksaleimposible, yjc, rd거래처, rd사원, util.StrIF(yiu = 2, xjigumjongstr, ""))
+                                    vxap0i = ItemUT.F최종이동일(xconn, xacctday, xjchr, n거래처코드, xoksaleimposible, yjc, rd거래처, rd사원, util.StrIF(n지점구분 = 2, xjigumjongstr, ""))
                                     If xoksaleimposible = True Then
-                                        yjn.fpS.Cells(i_s, yjn.pos("삭제체크P", True)).Value = -1
-                                        yjn.fpS.Cells(i_s, i - 1).Text = ""
+                                        frm인쇄.fpS.Cells(i_s, frm인쇄.pos("삭제체크P", True)).Value = -1
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = ""
                                     Else
                                         If vxitemddd(i, 2).ToString = "소비자가" Then
-                                            yjn.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "원", -1, -1)
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, vxitemddd(i, 4), "원", -1, -1)
                                         Else
-                                            yjn.fpS.Cells(i_s, i - 1).Text = xacctday
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = xacctday
                                         End If
                                     End If
 
@@ -759,18 +759,18 @@ Partial Public Class ITEMLISTpr
                                     vxap0i = util.F바코드체크(.Item("바코드"))
                                 Case "대분류특별할인P"
                                     nu = True
-                                    If yio = 0 Then
+                                    If n거래처코드 = 0 Then
                                         vxap0i = 0
-                                        yjn.fpS.Cells(i_s, i - 1).Text = ""
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = ""
                                     Else
                                         ' The special discount is looked up by the item's 대분류 and
                                         ' shown with a fixed format when the sale is allowed.
-                                        vxap0i = ItemUT.P대분류특별할인(xconn, CInt(.Item("대분류")), yio, xoksaleimposible)
+                                        vxap0i = ItemUT.P대분류특별할인(xconn, CInt(.Item("대분류")), n거래처코드, xoksaleimposible)
                                         If xoksaleimposible = True Then
-                                            yjn.fpS.Cells(i_s, yjn.pos("삭제체크P", True)).Value = -1
-                                            yjn.fpS.Cells(i_s, i - 1).Text = ""
+                                            frm인쇄.fpS.Cells(i_s, frm인쇄.pos("삭제체크P", True)).Value = -1
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = ""
                                         Else
-                                            yjn.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, "PPTTTT한", "", -1, -1)
+                                            frm인쇄.fpS.Cells(i_s, i - 1).Text = util.TRA(vxap0i, "PPTTTT한", "", -1, -1)
                                         End If
                                     End If
                                 Case "부가세액P"
@@ -817,15 +817,15 @@ Partial Public Class ITEMLISTpr
                             nu = False
                         Else
                             If vxitemddd(i, 4) = "" Then
-                                yjn.fpS.Cells(i_s, i - 1).Text = vxap0i
+                                frm인쇄.fpS.Cells(i_s, i - 1).Text = vxap0i
                             Else
                                 If vxitemddd(i, 4) = DECLAR.IMAGE Then
-                                    ItemUT.PHOTO인식(yjn.fpS, i_s, i - 1, util.NullToStr(.Item("품명_규격")), util.NullToStr(.Item("바코드")))
+                                    ItemUT.PHOTO인식(frm인쇄.fpS, i_s, i - 1, util.NullToStr(.Item("품명_규격")), util.NullToStr(.Item("바코드")))
                                 Else
                                     If util.drTYPE(vxap0i) = "0" Then
-                                        yjn.fpS.Cells(i_s, i - 1).Value = yjn.f숫자소트변환(vxap0i, vxitemddd(i, 4))
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Value = frm인쇄.f숫자소트변환(vxap0i, vxitemddd(i, 4))
                                     Else
-                                        yjn.fpS.Cells(i_s, i - 1).Text = vxap0i
+                                        frm인쇄.fpS.Cells(i_s, i - 1).Text = vxap0i
                                     End If
                                 End If
                             End If
@@ -837,21 +837,21 @@ Partial Public Class ITEMLISTpr
         ' The connection is closed only after the loop, because the per-item ItemUT calls use it.
         xconn.Close()
         ' Unused pre-sized rows are dropped, so the sheet holds exactly the written items.
-        yjn.fpS.RowCount = i_s + 1
+        frm인쇄.fpS.RowCount = i_s + 1
         ' Flagged rows are removed from the bottom up, so removing a row never shifts a row still
         ' to be checked.
         If ck미등록품목출력.Checked = False Then
-            i_s = yjn.fpS.RowCount - 1
+            i_s = frm인쇄.fpS.RowCount - 1
             Do Until i_s < 0
-                If yjn.fpS.Cells(i_s, yjn.pos("삭제체크P", True)).Value = -1 Then
-                    yjn.fpS.Rows(i_s).Remove()        'row삭제
+                If frm인쇄.fpS.Cells(i_s, frm인쇄.pos("삭제체크P", True)).Value = -1 Then
+                    frm인쇄.fpS.Rows(i_s).Remove()        'row삭제
                 End If
                 i_s -= 1
             Loop
         End If
-        ' If every row was filtered or removed, the report stops here without totals and yis is
+        ' If every row was filtered or removed, the report stops here without totals and is출력완료 is
         ' not set.
-        If yjn.fpS.RowCount = 0 Then
+        If frm인쇄.fpS.RowCount = 0 Then
             Me.Cursor = Cursors.Arrow
             F버튼설정(False)
             MsgBox("조회 결과 잘못된 형태로 정리된 것으로 나타났습니다.")
@@ -859,10 +859,10 @@ Partial Public Class ITEMLISTpr
         End If
         ' Totals are computed from the cells now in the sheet, so removed rows never count; the
         ' checkboxes choose subtotals and subtotal-only output.
-        yjn.P합계표시(ck소계.Checked, False, "합계", 0, False, 1, ck소계만출력.Checked)      '현재 스프레드 내역에서 바로 합계를 도출한다
+        frm인쇄.P합계표시(ck소계.Checked, False, "합계", 0, False, 1, ck소계만출력.Checked)      '현재 스프레드 내역에서 바로 합계를 도출한다
 
-        ' yis is set only on this path, after a non-empty sheet has been filled and totalled.
-        yis = True
+        ' is출력완료 is set only on this path, after a non-empty sheet has been filled and totalled.
+        is출력완료 = True
 
         Finally
             xconn.Close()

@@ -38,39 +38,39 @@ Partial Public Class ITEMLISTpr
     Private xCancleJOB As Boolean
 
     Private xMAX수량 As Integer
-    Private yiu As Integer
+    Private n지점구분 As Integer
 
     ''' <summary>
     ''' The array is Nothing until it is allocated, so reading its Length or an element before that
     ''' throws NullReferenceException.
     ''' </summary>
-    Private yiv() As Integer
+    Private a지점목록() As Integer
 
-    Private yiw As DataTable     'ACT: 재고량
-    Private yix As DataTable
-    Private yiy As DataTable
-    Private yiz As C본사재고
+    Private dt본사재고 As DataTable     'ACT: 재고량
+    Private dt매장재고 As DataTable
+    Private dt박스재고 As DataTable
+    Private x본사현재고 As C본사재고
 
-    Private yja As DataTable
-    Private yjb As DataTable
+    Private dt본사현재고 As DataTable
+    Private dt발가 As DataTable
     Private yjc As Integer
 
     ''' <summary>
     ''' Declared as the untyped System.Array, its elements come back as Object and need a cast
     ''' before use as a specific type.
     ''' </summary>
-    Private yjd As Array
+    Private a보고서양식 As Array
     Private xAUTOComma As Boolean
 
-    Private yjf As String
+    Private s보고서명 As String
 
-    Private yjg As String
+    Private s제목설정키 As String
 
     Private xMASTERCOUNT As Integer
 
-    Private yji As String
+    Private s폭디폴트 As String
 
-    Private yjj As String
+    Private s폰트디폴트 As String
 
     Private xDRQWRY As String
 
