@@ -12,19 +12,19 @@ Partial Public Class GuraeGet
     End Sub
     '_____________________________________________________________TAB 기본형식
     Private Sub bt구분찾기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt구분찾기.Click
-        ' Opens the category picker with the current tef as its default selection, so a second
+        ' Opens the category picker with the current n거래처구분 as its default selection, so a second
         ' click starts on the previously chosen category.
-        Dim nRet As Integer = Get_GURGUBUN(tef)
+        Dim nRet As Integer = Get_GURGUBUN(n거래처구분)
 
-        ' The value 10 is refused: a message is shown and both tef and tb구분 keep their previous
+        ' The value 10 is refused: a message is shown and both n거래처구분 and tb구분 keep their previous
         ' values.
         If nRet = 10 Then
             MsgBox("선택사항중에 이항목을 선택할수없습니다.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "구분선택")
             Exit Sub
         Else
-            ' Any other returned value becomes the new tef, and the matching label in GURARR is
-            ' shown, so tef and tb구분 stay in step.
-            tef = nRet
+            ' Any other returned value becomes the new n거래처구분, and the matching label in GURARR is
+            ' shown, so n거래처구분 and tb구분 stay in step.
+            n거래처구분 = nRet
             tb구분.Text = GURARR(nRet)
         End If
     End Sub
@@ -85,8 +85,8 @@ arrstr담기기:
 
     '_____________________________________________________________TAB3 입금/ 외상금액
     Private Sub bt연간거래_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt연간거래.Click
-        ' When ted is positive, the annual-trade dialog is blocked and only a notice is shown.
-        If ted > 0 Then
+        ' When n멀티커넥션 is positive, the annual-trade dialog is blocked and only a notice is shown.
+        If n멀티커넥션 > 0 Then
             Call SIGN("업무 제한", 2, "본 사이트에 접속중이므로 이어서 직접로그인하실수 없습니다. 로그아웃후 재접속 부탁드립니다.", True, False, True)
             Exit Sub
         End If
@@ -94,10 +94,10 @@ arrstr담기기:
         ' then.
         Cursor = Cursors.WaitCursor
         Dim dial As New GuraeGet3
-        dial.c코드 = tec
-        dial.c멀티커넥션 = ted
+        dial.c코드 = n거래처코드
+        dial.c멀티커넥션 = n멀티커넥션
         dial.c이름 = tb상호.Text
-        dial.pWORK = teb
+        dial.pWORK = s작업
         dial.WORK = "GURA연간거래"
         dial.ShowDialog()
         dial.Dispose()
@@ -105,18 +105,18 @@ arrstr담기기:
     End Sub
     '______________________________________________________________TAB4 기타사항
     Private Sub bt기타_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt기타.Click
-        ' GuraeGet2 gets the record tdy and the current trade name. Its controls are read back
+        ' GuraeGet2 gets the record dt거래처사본 and the current trade name. Its controls are read back
         ' after it closes, which works because ShowDialog does not dispose it; it is disposed after.
         Dim dial As New GuraeGet2
-        dial.c코드 = tec
+        dial.c코드 = n거래처코드
         dial.c이름 = tb상호.Text
         dial.pWORK = "기타사항"
-        dial.dt레코드 = tdy
+        dial.dt레코드 = dt거래처사본
         dial.ShowDialog()
-        ' tem takes the branch combo's selected index, and ten takes the number derived from
+        ' n지점선택 takes the branch combo's selected index, and n사원고정 takes the number derived from
         ' cb사원고정's text through SUBS and drVAL.
-        tem = dial.cb지점.SelectedIndex
-        ten = CInt(drVAL(SUBS(dial.cb사원고정.Text, 51, 10000000), True))
+        n지점선택 = dial.cb지점.SelectedIndex
+        n사원고정 = CInt(drVAL(SUBS(dial.cb사원고정.Text, 51, 10000000), True))
         dial.Dispose()
     End Sub
     Private Sub tb이메일_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb이메일.GotFocus
@@ -134,7 +134,7 @@ arrstr담기기:
     ''' mode, empty input or a valid address it returns True.
     ''' </summary>
     Function 이메일체크() As Boolean
-        If teb = "조회" Then Return True
+        If s작업 = "조회" Then Return True
         ' Strips the text through STRT before the check, so what is checked is also what stays in
         ' the box.
         tb이메일.Text = STRT(tb이메일.Text, " ", "")
@@ -358,8 +358,8 @@ tb비고4.KeyUp
     Private Sub ctm관리카드_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm관리카드.Click
         Cursor = Cursors.WaitCursor
         Dim dial As New ValraTraCredit
-        dial.pWORK = teb
-        dial.dt거래처 = tdy
+        dial.pWORK = s작업
+        dial.dt거래처 = dt거래처사본
         ' Only an OK result runs bt저장_Click with the same sender and args; a cancel leaves the form
         ' unchanged. The same pattern is used by the next two menu handlers.
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -372,8 +372,8 @@ tb비고4.KeyUp
     Private Sub ctm담당리스트_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm담당리스트.Click
         Cursor = Cursors.WaitCursor
         Dim dial As New ValraTraDAM
-        dial.pWORK = teb
-        dial.dt거래처 = tdy
+        dial.pWORK = s작업
+        dial.dt거래처 = dt거래처사본
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
             bt저장_Click(sender, e)
         End If
@@ -384,8 +384,8 @@ tb비고4.KeyUp
     Private Sub ctm채권회수계획서_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm채권회수계획서.Click
         Cursor = Cursors.WaitCursor
         Dim dial As New ValraTraMoneyPlan
-        dial.pWORK = teb
-        dial.dt거래처 = tdy
+        dial.pWORK = s작업
+        dial.dt거래처 = dt거래처사본
         If dial.ShowDialog() = Windows.Forms.DialogResult.OK Then
             bt저장_Click(sender, e)
         End If
@@ -396,8 +396,8 @@ tb비고4.KeyUp
         ' The popup opens only when the 거래관리카드팝업 setting equals 1.
         If cfg숫자("", "거래관리카드팝업", "") = 1 Then
             Dim dial5 As New ValraTraPopUp
-            dial5.pWORK = teb
-            dial5.dt거래처 = tdy
+            dial5.pWORK = s작업
+            dial5.dt거래처 = dt거래처사본
             dial5.ShowDialog()
             dial5.Dispose()
         End If
@@ -412,10 +412,10 @@ tb비고4.KeyUp
     End Sub
 
     Private Sub bt사진등록_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt사진등록.Click
-        teo.ShowDialog()
-        ' The button caption and colour follow whether teo.tb위치 holds a path: 사진보기 in normal text
+        frm사진편집.ShowDialog()
+        ' The button caption and colour follow whether frm사진편집.tb위치 holds a path: 사진보기 in normal text
         ' if it does, blue 사진등록 if not.
-        If teo.tb위치.Text.Length > 0 Then
+        If frm사진편집.tb위치.Text.Length > 0 Then
             bt사진등록.Text = "사진보기" : bt사진등록.ForeColor = SystemColors.ControlText
         Else
             bt사진등록.Text = "사진등록" : bt사진등록.ForeColor = Color.Blue

@@ -1,21 +1,21 @@
 Partial Public Class GuraeGet
     Inherits System.Windows.Forms.Form
 
-    Dim teb As String
+    Dim s작업 As String
     ''' <summary>
     ''' Used in tex as the customer number in the central-service query, so it must be set before
     ''' tex runs; as an Integer it goes into the query text as a plain number.
     ''' </summary>
-    Dim tec As Integer
+    Dim n거래처코드 As Integer
 
     ''' <summary>
-    ''' teb is the job text (e.g. "조회", "개인"), tec the 코드 to load (0 for a new one), ted the
-    ''' al멀티커넥션 entry and tef the 구분 index.
+    ''' s작업 is the job text (e.g. "조회", "개인"), n거래처코드 the 코드 to load (0 for a new one), n멀티커넥션 the
+    ''' al멀티커넥션 entry and n거래처구분 the 구분 index.
     ''' </summary>
     Public Sub New(ByVal p작업 As String, ByVal p코드 As Integer, ByVal p멀티 As Integer, ByVal p구분 As Integer)
         MyBase.New()
         InitializeComponent()
-        teb = p작업 : tec = p코드 : ted = p멀티 : tef = p구분
+        s작업 = p작업 : n거래처코드 = p코드 : n멀티커넥션 = p멀티 : n거래처구분 = p구분
     End Sub
 
     ''' <summary>
@@ -148,7 +148,7 @@ Partial Public Class GuraeGet
     ''' <summary>
     ''' Administrator comparison panel. It does nothing unless is호스트OK is set and the job title is
     ''' one of the two checked. It then shows gb직원 and, if the central service has a record for
-    ''' customer tec, fills the vip buttons and colours the ones that differ from the local text
+    ''' customer n거래처코드, fills the vip buttons and colours the ones that differ from the local text
     ''' boxes.
     ''' </summary>
     Private Sub tex()
@@ -160,7 +160,7 @@ Partial Public Class GuraeGet
 
             ' Only the first returned row is used. With no rows the panel stays visible, but the
             ' vip buttons and the form height stay unchanged.
-            Dim dt As DataTable = UtilWebService.QryHome("select * from RegNum where svcid = 1 And custno = " & tec, True)
+            Dim dt As DataTable = UtilWebService.QryHome("select * from RegNum where svcid = 1 And custno = " & n거래처코드, True)
             If dt.Rows.Count > 0 Then
                 ' Grows the form to 673 so the panel fits; this happens only when a record was
                 ' found.

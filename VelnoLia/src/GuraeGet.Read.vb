@@ -2,50 +2,50 @@ Partial Public Class GuraeGet
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' tdx receives the fetched row, while tdy and tdz are separate copies of it taken right after
-    ''' loading, so later changes to tdx do not reach them.
+    ''' dt거래처정보 receives the fetched row, while dt거래처사본 and dt거래처원본 are separate copies of it taken right after
+    ''' loading, so later changes to dt거래처정보 do not reach them.
     ''' </summary>
-    Dim tdx, tdy, tdz As DataTable
-    Dim tea As System.Data.OleDb.OleDbDataAdapter
+    Dim dt거래처정보, dt거래처사본, dt거래처원본 As DataTable
+    Dim da거래처 As System.Data.OleDb.OleDbDataAdapter
     ''' <summary>
-    ''' tec is the 코드 value used in the query, ted picks an entry of al멀티커넥션 when above zero, and
-    ''' tef holds the 구분 index once it has been range-checked.
+    ''' n거래처코드 is the 코드 value used in the query, n멀티커넥션 picks an entry of al멀티커넥션 when above zero, and
+    ''' n거래처구분 holds the 구분 index once it has been range-checked.
     ''' </summary>
-    Dim ted As Int32
-    Dim tef As Int32
+    Dim n멀티커넥션 As Int32
+    Dim n거래처구분 As Int32
     ''' <summary>
-    ''' teg and teh keep 상호 and 사업자번호 exactly as loaded, before the user edits the boxes.
+    ''' s원상호 and s원사업자번호 keep 상호 and 사업자번호 exactly as loaded, before the user edits the boxes.
     ''' </summary>
-    Dim teg, teh As String
+    Dim s원상호, s원사업자번호 As String
     ''' <summary>
-    ''' teo supplies the photo path box and picture box that 초기화1 fills; every access to it is
+    ''' frm사진편집 supplies the photo path box and picture box that 초기화1 fills; every access to it is
     ''' wrapped in Try, so its failures never stop loading.
     ''' </summary>
-    Dim teo As PicEdit
+    Dim frm사진편집 As PicEdit
 
 
     ''' <summary>
-    ''' Loads the single row whose 코드 equals tec and copies it into the controls. If no row comes
+    ''' Loads the single row whose 코드 equals n거래처코드 and copies it into the controls. If no row comes
     ''' back, the dialog ends with Cancel before any control is touched.
     ''' </summary>
     Private Sub 초기화1()
         Dim cn0 As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection(ConnStr)
 
-        ' A positive ted replaces the default connection with element (1) of that al멀티커넥션 entry;
+        ' A positive n멀티커넥션 replaces the default connection with element (1) of that al멀티커넥션 entry;
         ' otherwise ConnStr is used.
-        If ted > 0 Then
-            cn0 = New System.Data.OleDb.OleDbConnection(al멀티커넥션(ted)(1))
+        If n멀티커넥션 > 0 Then
+            cn0 = New System.Data.OleDb.OleDbConnection(al멀티커넥션(n멀티커넥션)(1))
         End If
-        ' tec is concatenated into the SQL as a bare number. Fill opens and closes the connection
+        ' n거래처코드 is concatenated into the SQL as a bare number. Fill opens and closes the connection
         ' on its own.
-        tea = New System.Data.OleDb.OleDbDataAdapter("select * from 구매처매입처 where 코드=" & tec, cn0)
+        da거래처 = New System.Data.OleDb.OleDbDataAdapter("select * from 구매처매입처 where 코드=" & n거래처코드, cn0)
 
-        tdx = New DataTable
-        tea.Fill(tdx)
+        dt거래처정보 = New DataTable
+        da거래처.Fill(dt거래처정보)
 
         ' Returning at once matters here, because the lines below read Rows(0), which would throw
         ' on an empty table.
-        If tdx.Rows.Count = 0 Then
+        If dt거래처정보.Rows.Count = 0 Then
             MsgBox("해당 자료가 없습니다.", MsgBoxStyle.Critical)
             Me.DialogResult = DialogResult.Cancel
             Me.Close()
@@ -55,18 +55,18 @@ Partial Public Class GuraeGet
 
         ' The New DataTable is replaced by the Copy straight away; what counts is that Copy
         ' duplicates both schema and data.
-        tdy = New DataTable
-        tdy = tdx.Copy
+        dt거래처사본 = New DataTable
+        dt거래처사본 = dt거래처정보.Copy
 
-        tdz = New DataTable
-        tdz = tdx.Copy
+        dt거래처원본 = New DataTable
+        dt거래처원본 = dt거래처정보.Copy
 
-        Dim w상태정보 As System.Data.DataRow = tdx.Rows(0)
+        Dim w상태정보 As System.Data.DataRow = dt거래처정보.Rows(0)
 
-        ' Text fields are filled one per column. The business name is also stored in teg, and the
-        ' 사업자번호 the same way in teh.
+        ' Text fields are filled one per column. The business name is also stored in s원상호, and the
+        ' 사업자번호 the same way in s원사업자번호.
         tb상호.Text = NullToStr(w상태정보("상호"))
-        teg = tb상호.Text
+        s원상호 = tb상호.Text
 
         tb비고4.Text = NullToStr(w상태정보("메모"))
         tb주소2.Text = NullToStr(w상태정보("주소2"))
@@ -86,7 +86,7 @@ Partial Public Class GuraeGet
         tb전화.Text = NullToStr(w상태정보("전화번호"))
         tb전화2.Text = NullToStr(w상태정보("전화번호2"))
         tb사업자번호.Text = NullToStr(w상태정보("사업자번호"))
-        teh = tb사업자번호.Text
+        s원사업자번호 = tb사업자번호.Text
         tb종번.Text = NullToStr(w상태정보("종사업자번호"))
         tb주민번호.Text = NullToStr(w상태정보("주민번호"))
         tb대표.Text = NullToStr(w상태정보("대표자"))
@@ -105,7 +105,7 @@ Partial Public Class GuraeGet
         cb선결재.SelectedIndex = NullToNum(w상태정보("선결재"))
 
         ''***구분
-        tef = NullToNum(w상태정보("구분"))
+        n거래처구분 = NullToNum(w상태정보("구분"))
 
         ' 단가등급 is stored 1-based. A stored 3 selects index 2, while 0, a null or anything above
         ' the item count falls back to index 5.
@@ -126,7 +126,7 @@ Partial Public Class GuraeGet
         End If
 
         Try
-            teo.tb위치.Text = NullToStr(w상태정보("사진위치"))
+            frm사진편집.tb위치.Text = NullToStr(w상태정보("사진위치"))
         Catch e As Exception
 
         End Try
@@ -146,21 +146,21 @@ Partial Public Class GuraeGet
 
         ' 구분 must lie in 1..x계정최대인덱스. A null read as 0, or an index past the maximum, becomes 1
         ' before GURARR is indexed.
-        If tef >= 1 And tef <= x계정최대인덱스 Then
+        If n거래처구분 >= 1 And n거래처구분 <= x계정최대인덱스 Then
             'OK
         Else
-            tef = 1
+            n거래처구분 = 1
         End If
 
-        tb구분.Text = GURARR(tef)
+        tb구분.Text = GURARR(n거래처구분)
 
         ' A non-empty photo path labels the button 수정 in normal text colour and loads the image
         ' from that path. An empty path shows 사진등록 in blue.
-        If teo.tb위치.Text.Length > 0 Then
+        If frm사진편집.tb위치.Text.Length > 0 Then
             bt사진등록.Text = "수정"
             bt사진등록.ForeColor = SystemColors.ControlText
             Try
-                teo.pb품목사진.ImageLocation = teo.tb위치.Text
+                frm사진편집.pb품목사진.ImageLocation = frm사진편집.tb위치.Text
             Catch e As Exception
 
             End Try

@@ -12,42 +12,42 @@ Partial Public Class GuraeGet
     ''' </summary>
     Private tdu As Boolean
     ''' <summary>
-    ''' tep holds the twenty recent-name menu items in display order, where index 0 is ctm최근검색1 and
+    ''' al최근검색메뉴 holds the twenty recent-name menu items in display order, where index 0 is ctm최근검색1 and
     ''' holds the newest name.
     ''' </summary>
-    Private tep As ArrayList
+    Private al최근검색메뉴 As ArrayList
 
     ''' <summary>
-    ''' F최근담당목록읽기 fills tep only when it is empty, so repeated calls never append the items twice, and
+    ''' F최근담당목록읽기 fills al최근검색메뉴 only when it is empty, so repeated calls never append the items twice, and
     ''' then reloads all twenty captions from the saved setting.
     ''' </summary>
     Private Sub F최근담당목록읽기()
-        If tep.Count = 0 Then
-            tep.Add(ctm최근검색1)
-            tep.Add(ctm최근검색2)
-            tep.Add(ctm최근검색3)
-            tep.Add(ctm최근검색4)
-            tep.Add(ctm최근검색5)
-            tep.Add(ctm최근검색6)
-            tep.Add(ctm최근검색7)
-            tep.Add(ctm최근검색8)
-            tep.Add(ctm최근검색9)
-            tep.Add(ctm최근검색10)
-            tep.Add(ctm최근검색11)
-            tep.Add(ctm최근검색12)
-            tep.Add(ctm최근검색13)
-            tep.Add(ctm최근검색14)
-            tep.Add(ctm최근검색15)
-            tep.Add(ctm최근검색16)
-            tep.Add(ctm최근검색17)
-            tep.Add(ctm최근검색18)
-            tep.Add(ctm최근검색19)
-            tep.Add(ctm최근검색20)
+        If al최근검색메뉴.Count = 0 Then
+            al최근검색메뉴.Add(ctm최근검색1)
+            al최근검색메뉴.Add(ctm최근검색2)
+            al최근검색메뉴.Add(ctm최근검색3)
+            al최근검색메뉴.Add(ctm최근검색4)
+            al최근검색메뉴.Add(ctm최근검색5)
+            al최근검색메뉴.Add(ctm최근검색6)
+            al최근검색메뉴.Add(ctm최근검색7)
+            al최근검색메뉴.Add(ctm최근검색8)
+            al최근검색메뉴.Add(ctm최근검색9)
+            al최근검색메뉴.Add(ctm최근검색10)
+            al최근검색메뉴.Add(ctm최근검색11)
+            al최근검색메뉴.Add(ctm최근검색12)
+            al최근검색메뉴.Add(ctm최근검색13)
+            al최근검색메뉴.Add(ctm최근검색14)
+            al최근검색메뉴.Add(ctm최근검색15)
+            al최근검색메뉴.Add(ctm최근검색16)
+            al최근검색메뉴.Add(ctm최근검색17)
+            al최근검색메뉴.Add(ctm최근검색18)
+            al최근검색메뉴.Add(ctm최근검색19)
+            al최근검색메뉴.Add(ctm최근검색20)
         End If
         ' The loop below reads items(0) through items(19), the same count of twenty passed here.
         Dim items() As String = drSPLIT(cfgRead("최근담당사용목록", "", ""), ",", 20, 1000)
         For i As Integer = 0 To 19
-            tep.Item(i).Text = items(i)
+            al최근검색메뉴.Item(i).Text = items(i)
         Next
     End Sub
     ''' <summary>
@@ -59,21 +59,21 @@ Partial Public Class GuraeGet
         F최근담당목록읽기()
         ' An exact match leaves the order unchanged and skips the save, and empty text matches any
         ' blank slot.
-        For i As Integer = 0 To tep.Count - 1
-            If tep.Item(i).Text = name Then
+        For i As Integer = 0 To al최근검색메뉴.Count - 1
+            If al최근검색메뉴.Item(i).Text = name Then
                 Exit Sub
             End If
         Next
         ' Copying from the end downward reads each slot before it is overwritten.
         For i As Integer = 19 To 1 Step -1
-            tep.Item(i).Text = tep.Item(i - 1).Text
+            al최근검색메뉴.Item(i).Text = al최근검색메뉴.Item(i - 1).Text
         Next
         ctm최근검색1.Text = newName
         Dim list As String = ""
         ' The saved string ends with a comma, for example "X,A,…,", and F최근담당목록읽기 reads it back in this
         ' form.
         For i As Integer = 0 To 19
-            list = list & tep.Item(i).Text & ","
+            list = list & al최근검색메뉴.Item(i).Text & ","
         Next
         cfg("최근담당사용목록", list)
     End Sub
@@ -124,12 +124,12 @@ Partial Public Class GuraeGet
     Private Sub bt최근담당사용내역지우기_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt최근담당사용내역지우기.Click
         If MsgBox("최근 담당 사용내역을 모두 지우시겠습니까?", MsgBoxStyle.YesNo, "LormeLia") = MsgBoxResult.Yes Then
             F최근담당목록읽기()
-            For i As Integer = 0 To tep.Count - 1
-                tep.Item(i).Text = ""
+            For i As Integer = 0 To al최근검색메뉴.Count - 1
+                al최근검색메뉴.Item(i).Text = ""
             Next
             Dim list As String = ""
             For i As Integer = 0 To 19
-                list = list & tep.Item(i).Text & ","
+                list = list & al최근검색메뉴.Item(i).Text & ","
             Next
             cfg("최근담당사용목록", list)
         End If

@@ -2,8 +2,8 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Saves the edited account in a fixed order: check the ID number, require a name, check for
-    ''' duplicates only if the name or number changed, load tec into tdx, write the form fields into
-    ''' row 0, save it, log every column that differs from tdz, then store the chosen options under
+    ''' duplicates only if the name or number changed, load n거래처코드 into dt거래처정보, write the form fields into
+    ''' row 0, save it, log every column that differs from dt거래처원본, then store the chosen options under
     ''' tej and close the form.
     ''' </summary>
     Private Sub bt저장_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장.Click
@@ -27,11 +27,11 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
             Exit Sub
         End If
 
-        ' The duplicate check runs only when the name differs from teg or the number differs from
-        ' teh, so resaving an unchanged account skips it.
-        If teg <> tb상호.Text Or teh <> tb사업자번호.Text Then
+        ' The duplicate check runs only when the name differs from s원상호 or the number differs from
+        ' s원사업자번호, so resaving an unchanged account skips it.
+        If s원상호 <> tb상호.Text Or s원사업자번호 <> tb사업자번호.Text Then
             '중복상호 체크
-            If Not ItemUT.F중복거래처검사(tec, tb상호.Text, tb사업자번호.Text) Then
+            If Not ItemUT.F중복거래처검사(n거래처코드, tb상호.Text, tb사업자번호.Text) Then
                 Exit Sub
             End If
         End If
@@ -41,13 +41,13 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
         Dim cs As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         cs.Open()
 
-        ' The command builder creates the UPDATE that tea.Update uses later; only row 0 of what
-        ' tec returns is edited.
-        tea = New System.Data.OleDb.OleDbDataAdapter("select * from " & tec, cs)
-        tdw = New System.Data.OleDb.OleDbCommandBuilder(tea)
-        tdx = New System.Data.DataTable
+        ' The command builder creates the UPDATE that da거래처.Update uses later; only row 0 of what
+        ' n거래처코드 returns is edited.
+        da거래처 = New System.Data.OleDb.OleDbDataAdapter("select * from " & n거래처코드, cs)
+        tdw = New System.Data.OleDb.OleDbCommandBuilder(da거래처)
+        dt거래처정보 = New System.Data.DataTable
         Try
-            tea.Fill(tdx)
+            da거래처.Fill(dt거래처정보)
         Catch
             cs.Close()
             Throw
@@ -55,13 +55,13 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
 
         ' When no row is found, the message is shown, the connection is closed and the method
         ' returns without setting DialogResult, so the form stays open.
-        If tdx.Rows.Count = 0 Then
+        If dt거래처정보.Rows.Count = 0 Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             MsgBox("원장수정을 할 수 없습니다", MsgBoxStyle.Critical)
             cs.Close()
             Exit Sub
         Else
-            Dim dr As System.Data.DataRow = tdx.Rows(0)
+            Dim dr As System.Data.DataRow = dt거래처정보.Rows(0)
             ' Each text goes through util.drLEFT with its column's limit, for example 70 for the
             ' name.
             dr("상호") = util.drLEFT(tb상호.Text, 70)
@@ -102,53 +102,53 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
             dr("부가세입력") = cb부가세입력.SelectedIndex
             dr("발수주") = cb발수주처리.SelectedIndex
             dr("선결재") = cb선결재.SelectedIndex
-            dr("상태") = tef
-            ' These values come from row 0 of tdy, not from the form. 유통비중8 takes DM2추가1, and only
+            dr("상태") = n거래처구분
+            ' These values come from row 0 of dt거래처사본, not from the form. 유통비중8 takes DM2추가1, and only
             ' some fields go through NullToNum.
-            dr("유통비중1") = tdy.Rows(0)("DM2배송부수1")
-            dr("유통비중2") = tdy.Rows(0)("DM2배송부수2")
-            dr("유통비중3") = tdy.Rows(0)("DM2배송부수3")
-            dr("유통비중4") = tdy.Rows(0)("DM2배송부수4")
-            dr("유통비중5") = tdy.Rows(0)("DM2배송부수5")
-            dr("유통비중6") = tdy.Rows(0)("DM2배송부수6")
-            dr("유통비중7") = util.NullToNum(tdy.Rows(0)("DM2배송부수7"))
-            dr("유통비중8") = tdy.Rows(0)("DM2추가1")
-            dr("유통비중9") = tdy.Rows(0)("DM2배송부수9")
-            dr("유통비중10") = tdy.Rows(0)("DM2배송부수10")
-            dr("유통비중11") = tdy.Rows(0)("DM2배송부수11")
-            dr("유통비중12") = tdy.Rows(0)("DM2배송부수12")
-            dr("유통비중13") = tdy.Rows(0)("DM2배송부수13")
-            dr("유통비중14") = tdy.Rows(0)("DM2배송부수14")
-            dr("디엠수금1") = tdy.Rows(0)("DM2수금부수1")
-            dr("디엠수금2") = util.NullToNum(tdy.Rows(0)("DM2수금부수2"))
-            dr("디엠수금3") = util.NullToNum(tdy.Rows(0)("DM2수금부수3"))
-            dr("디엠반납1") = util.NullToNum(tdy.Rows(0)("DM2반납부수1"))
-            dr("디엠반납2") = tdy.Rows(0)("DM2반납부수2")
-            dr("디엠반납3") = tdy.Rows(0)("DM2반납부수3")
-            dr("디엠반납4") = tdy.Rows(0)("DM2반납부수4")
-            dr("디엠반납5") = tdy.Rows(0)("DM2반납부수5")
-            dr("디엠반납6") = tdy.Rows(0)("DM2반납부수6")
-            dr("디엠반납7") = tdy.Rows(0)("DM2반납부수7")
+            dr("유통비중1") = dt거래처사본.Rows(0)("DM2배송부수1")
+            dr("유통비중2") = dt거래처사본.Rows(0)("DM2배송부수2")
+            dr("유통비중3") = dt거래처사본.Rows(0)("DM2배송부수3")
+            dr("유통비중4") = dt거래처사본.Rows(0)("DM2배송부수4")
+            dr("유통비중5") = dt거래처사본.Rows(0)("DM2배송부수5")
+            dr("유통비중6") = dt거래처사본.Rows(0)("DM2배송부수6")
+            dr("유통비중7") = util.NullToNum(dt거래처사본.Rows(0)("DM2배송부수7"))
+            dr("유통비중8") = dt거래처사본.Rows(0)("DM2추가1")
+            dr("유통비중9") = dt거래처사본.Rows(0)("DM2배송부수9")
+            dr("유통비중10") = dt거래처사본.Rows(0)("DM2배송부수10")
+            dr("유통비중11") = dt거래처사본.Rows(0)("DM2배송부수11")
+            dr("유통비중12") = dt거래처사본.Rows(0)("DM2배송부수12")
+            dr("유통비중13") = dt거래처사본.Rows(0)("DM2배송부수13")
+            dr("유통비중14") = dt거래처사본.Rows(0)("DM2배송부수14")
+            dr("디엠수금1") = dt거래처사본.Rows(0)("DM2수금부수1")
+            dr("디엠수금2") = util.NullToNum(dt거래처사본.Rows(0)("DM2수금부수2"))
+            dr("디엠수금3") = util.NullToNum(dt거래처사본.Rows(0)("DM2수금부수3"))
+            dr("디엠반납1") = util.NullToNum(dt거래처사본.Rows(0)("DM2반납부수1"))
+            dr("디엠반납2") = dt거래처사본.Rows(0)("DM2반납부수2")
+            dr("디엠반납3") = dt거래처사본.Rows(0)("DM2반납부수3")
+            dr("디엠반납4") = dt거래처사본.Rows(0)("DM2반납부수4")
+            dr("디엠반납5") = dt거래처사본.Rows(0)("DM2반납부수5")
+            dr("디엠반납6") = dt거래처사본.Rows(0)("DM2반납부수6")
+            dr("디엠반납7") = dt거래처사본.Rows(0)("DM2반납부수7")
             ' This loop runs after the fields above and skips 비고1, 비고2, 비고3 and 비고5, so the
             ' values written to them from the form are kept.
             For i = 1 To 20
                 If i <> 1 AndAlso i <> 2 AndAlso i <> 3 AndAlso i <> 5 Then
-                    dr("비고" & i) = tdy.Rows(0)("예비" & i)
+                    dr("비고" & i) = dt거래처사본.Rows(0)("예비" & i)
                 End If
             Next
 
-            ' Only when teb is "개인" is 최초등록일 set to the server clock's date, in yyyy-MM-dd form.
-            If teb = "개인" Then
+            ' Only when s작업 is "개인" is 최초등록일 set to the server clock's date, in yyyy-MM-dd form.
+            If s작업 = "개인" Then
                 dr("최초등록일") = Format(config.x서버시계, "yyyy-MM-dd")
             End If
 
             dr("단가등급") = cb단가등급.SelectedIndex + 1
             dr("단가처리") = cb단가처리법.SelectedIndex
-            dr("DM3") = tdy.Rows(0)("DM3")
+            dr("DM3") = dt거래처사본.Rows(0)("DM3")
 
-            ' If reading teo.tb위치 fails, the error is ignored and 위치코드 keeps its loaded value.
+            ' If reading frm사진편집.tb위치 fails, the error is ignored and 위치코드 keeps its loaded value.
             Try
-                dr("위치코드") = util.drLEFT(teo.tb위치.Text, 255)
+                dr("위치코드") = util.drLEFT(frm사진편집.tb위치.Text, 255)
             Catch ex As Exception
             End Try
 
@@ -157,40 +157,40 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
             dr("출력색상") = System.Drawing.ColorTranslator.ToHtml(tb색상지정.BackColor) & "," & _
                              System.Drawing.ColorTranslator.ToHtml(tb색상지정.ForeColor)
 
-            ' This only clears the local variable; the edited row stays in tdx for Update.
+            ' This only clears the local variable; the edited row stays in dt거래처정보 for Update.
             dr = Nothing
 
             Try
 
-                tea.Update(tdx)
+                da거래처.Update(dt거래처정보)
 
                 Dim tmp수정내역 As String = ""
-                ' Columns are matched by position, so tdz and tdx must list their columns in the
-                ' same order. Each difference adds ",[caption]tdz value→tdx value"; for example, a
+                ' Columns are matched by position, so dt거래처원본 and dt거래처정보 must list their columns in the
+                ' same order. Each difference adds ",[caption]dt거래처원본 value→dt거래처정보 value"; for example, a
                 ' name change from A to B adds ",[상호]A→B".
-                For i = 0 To tdz.Columns.Count - 1
-                    Dim dr2 As System.Data.DataRow = tdz.Rows(0)
+                For i = 0 To dt거래처원본.Columns.Count - 1
+                    Dim dr2 As System.Data.DataRow = dt거래처원본.Rows(0)
 
-                    Select Case tdz.Columns(i).DataType.ToString.ToUpper
+                    Select Case dt거래처원본.Columns(i).DataType.ToString.ToUpper
                         Case "SYSTEM.INT16".ToUpper, "SYSTEM.INT32".ToUpper, "SYSTEM.INT64".ToUpper
                             Dim st_new As String = dr2(i).ToString
-                            Dim st_old As String = tdx.Rows(0)(i).ToString
+                            Dim st_old As String = dt거래처정보.Rows(0)(i).ToString
 
                             ' Integer columns are compared as numbers after NullToNum; all other
                             ' types are compared as text.
-                            If util.NullToNum(dr2(i)) <> util.NullToNum(tdx.Rows(0)(i)) Then
-                                tmp수정내역 &= ",[" & tdz.Columns(i).Caption & "]" & dr2(i).ToString & "→" & tdx.Rows(0)(i).ToString
+                            If util.NullToNum(dr2(i)) <> util.NullToNum(dt거래처정보.Rows(0)(i)) Then
+                                tmp수정내역 &= ",[" & dt거래처원본.Columns(i).Caption & "]" & dr2(i).ToString & "→" & dt거래처정보.Rows(0)(i).ToString
                             End If
                         Case Else
-                            If dr2(i).ToString <> tdx.Rows(0)(i).ToString Then
-                                tmp수정내역 &= ",[" & tdz.Columns(i).Caption & "]" & dr2(i).ToString & "→" & tdx.Rows(0)(i).ToString
+                            If dr2(i).ToString <> dt거래처정보.Rows(0)(i).ToString Then
+                                tmp수정내역 &= ",[" & dt거래처원본.Columns(i).Caption & "]" & dr2(i).ToString & "→" & dt거래처정보.Rows(0)(i).ToString
                             End If
                     End Select
                     dr2 = Nothing
                 Next
 
                 ' The log is written on the same connection before Finally closes it.
-                MainUt.F작업로그기록(cs, tec & " " & teg & " -> " & tb상호.Text, "상호 변경 " + teb, False, "", 0, tmp수정내역.Trim)
+                MainUt.F작업로그기록(cs, n거래처코드 & " " & s원상호 & " -> " & tb상호.Text, "상호 변경 " + s작업, False, "", 0, tmp수정내역.Trim)
 
             Catch ex As Exception
                 ' On failure the error text is shown and the dialog result is set to Cancel before
@@ -216,13 +216,13 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
             '업데이트후 설정에 캐슁
             Dim sst As String = ""
             ' The setting string is built from TRA segments in a fixed order: the five combo
-            ' choices, the 선택값저장 flag, then tem, ten and tef. util.cfg stores it under key tej.
+            ' choices, the 선택값저장 flag, then n지점선택, n사원고정 and n거래처구분. util.cfg stores it under key tej.
             sst = util.TRA(cb디엠.SelectedIndex, "", kwm, -1, -1) & util.TRA(cb디엠발송지.SelectedIndex, "", kwm, -1, -1) & util.TRA(cb부가세입력.SelectedIndex, "", kwm, -1, -1) & _
                   util.TRA(cb발수주처리.SelectedIndex, "", kwm, -1, -1) & util.TRA(cb단가등급.SelectedIndex + 1, "", kwm, -1, -1)
             sst &= util.StrIF(ck선택사항기억.Checked, "선택값저장", "")
-            sst &= util.TRA(tem, "", "", -1, -1)
-            sst &= util.TRA(ten, "", "", -1, -1)
-            sst &= util.TRA(tef, "", "", -1, -1)
+            sst &= util.TRA(n지점선택, "", "", -1, -1)
+            sst &= util.TRA(n사원고정, "", "", -1, -1)
+            sst &= util.TRA(n거래처구분, "", "", -1, -1)
             util.cfg(tej, sst)
         End If
 
@@ -233,17 +233,17 @@ Partial Public Class GuraeGet : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' Counts the rows in tec whose 상호 matches the typed text exactly, without trimming, and
+    ''' Counts the rows in n거래처코드 whose 상호 matches the typed text exactly, without trimming, and
     ''' reports whether that name exists. The text goes in as a positional OLE DB parameter.
     ''' </summary>
     Private Sub bt중복검사_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt중복검사.Click
         Dim cs As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         cs.Open()
-        tdv = cs.CreateCommand
-        tdv.CommandText = "select count(상호) from " & tec & " where 상호=?"
-        tdv.Parameters.AddWithValue("?", tb상호.Text)
+        cmd상호검사 = cs.CreateCommand
+        cmd상호검사.CommandText = "select count(상호) from " & n거래처코드 & " where 상호=?"
+        cmd상호검사.Parameters.AddWithValue("?", tb상호.Text)
         ' ExecuteScalar returns an Object, so this comparison with 0 is resolved at run time.
-        If tdv.ExecuteScalar > 0 Then
+        If cmd상호검사.ExecuteScalar > 0 Then
             MsgBox("동일상호가 존재합니다")
         Else
             MsgBox("동일상호가 없습니다")

@@ -68,7 +68,7 @@ Partial Public Class GuraeGet
     ''' SELECT reads a single table that returns a key column. Otherwise generating those commands
     ''' throws.
     ''' </summary>
-    Dim tdv As OleDbCommand
+    Dim cmd상호검사 As OleDbCommand
     Dim tdw As OleDbCommandBuilder
 
     ''' <summary>
@@ -105,8 +105,8 @@ Partial Public Class GuraeGet
     ''' </summary>
     Dim tek As ImeMode
     Dim PreviousFocusRectangle As Integer
-    Dim tem As Integer
-    Dim ten As Integer
+    Dim n지점선택 As Integer
+    Dim n사원고정 As Integer
 
     ''' <summary>
     ''' The field has the same name as its type and remains Nothing until an instance is assigned.
