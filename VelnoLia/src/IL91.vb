@@ -12,12 +12,12 @@ Partial Public Class Tio전표찾기
     ''' keeps the last checked row's number.
     ''' </summary>
     Public mJunNo As Integer
-    Dim aozj As OleDbCommand
-    Dim apah As fp유틸
+    Dim cmd전표 As OleDbCommand
+    Dim fp그리드유틸 As fp유틸
     Public ParamConn As OleDbConnection
-    Dim aozh As OleDbDataAdapter
-    Dim aozn As OleDbDataReader
-    Dim aozo As DataTable
+    Dim da전표 As OleDbDataAdapter
+    Dim rd전표 As OleDbDataReader
+    Dim dt전표 As DataTable
     ''' <summary>
     ''' Holds the 확정_주영구분 text of the row currently being checked.
     ''' </summary>
@@ -55,7 +55,7 @@ Partial Public Class Tio전표찾기
             For i = 0 To .fps.RowCount - 1
                 With .fps
                     If .Cells(i, 0).Value = True AndAlso .Rows(i).Visible Then
-                        junData = drLEFT(.Cells(i, apah.pos("전표일자", True, True)).Text, 4)
+                        junData = drLEFT(.Cells(i, fp그리드유틸.pos("전표일자", True, True)).Text, 4)
                         If util.drVAL(junData, True) = config.x가상시계.Year And a연월일.Year = (config.x가상시계.Year - 1) Then
                             b타연간이동 = True
                         End If
@@ -92,42 +92,42 @@ Partial Public Class Tio전표찾기
             For i = 0 To .fps.RowCount - 1
                 With .fps
                     If .Cells(i, 0).Value = True AndAlso .Rows(i).Visible Then
-                        junData = SUBS(.Cells(i, apah.pos("확정_대체분개", True, True)).Text, 3, 10000000)
-                        mJunNo = CInt(drVAL(.Cells(i, apah.pos("확정_전표번호", True, True)).Text, True))
-                        apag = .Cells(i, apah.pos("확정_주영구분", True, True)).Text
-                        a대표일자 = .Cells(i, apah.pos("대표", True, True)).Text
+                        junData = SUBS(.Cells(i, fp그리드유틸.pos("확정_대체분개", True, True)).Text, 3, 10000000)
+                        mJunNo = CInt(drVAL(.Cells(i, fp그리드유틸.pos("확정_전표번호", True, True)).Text, True))
+                        apag = .Cells(i, fp그리드유틸.pos("확정_주영구분", True, True)).Text
+                        a대표일자 = .Cells(i, fp그리드유틸.pos("대표", True, True)).Text
                         If a대표일자 = "대표" Or a대표일자 = "사용중" Then MsgBox("대표일자는 이동시킬수 없어요") : Exit Sub
                         ' A row in il91 for this CompID and JunNo means another PC holds the slip,
                         ' and the whole move stops at the first such slip.
-                        aozj = ParamConn.CreateCommand
-                        aozj.CommandText = "select sb0.성명, 접속시간" &
+                        cmd전표 = ParamConn.CreateCommand
+                        cmd전표.CommandText = "select sb0.성명, 접속시간" &
                         " from il91 as il91" &
                         " left join sb0 as sb0" &
                         " on il91.grpCompID = sb0.번호" &
                         " where il91.CompID = ? and il91.JunNo = ?"
-                        aozj.Parameters.AddWithValue("@CompID", junData)
-                        aozj.Parameters.AddWithValue("@JunNo", mJunNo)
-                        aozn = aozj.ExecuteReader
-                        If aozn.Read Then
-                            MsgBox("다른 PC에서 작업중, " & Chr(&HA) & Chr(&HD) & " 작업자 : " & aozn("성명") & Chr(&HA) & Chr(&HD) & "접속시간 : " & util.NullToStr(aozn("접속시간")) & " !! 오류 !!" & Chr(&HA) & Chr(&HD) & " 명색에" & " 오류(왜냐하면, 다른 PC에서 작업중이라서요.)", MsgBoxStyle.Critical, "")
-                            ' The reader is closed on both branches because aozj runs its next
+                        cmd전표.Parameters.AddWithValue("@CompID", junData)
+                        cmd전표.Parameters.AddWithValue("@JunNo", mJunNo)
+                        rd전표 = cmd전표.ExecuteReader
+                        If rd전표.Read Then
+                            MsgBox("다른 PC에서 작업중, " & Chr(&HA) & Chr(&HD) & " 작업자 : " & rd전표("성명") & Chr(&HA) & Chr(&HD) & "접속시간 : " & util.NullToStr(rd전표("접속시간")) & " !! 오류 !!" & Chr(&HA) & Chr(&HD) & " 명색에" & " 오류(왜냐하면, 다른 PC에서 작업중이라서요.)", MsgBoxStyle.Critical, "")
+                            ' The reader is closed on both branches because cmd전표 runs its next
                             ' query on the same connection.
-                            aozn.Close()
+                            rd전표.Close()
                             Exit Sub
                         Else
-                            aozn.Close()
+                            rd전표.Close()
                         End If
 
                         ' Checks that the slip still exists in its own year's table. The table
                         ' name is built from drLEFT of the key and cannot be passed as a
                         ' parameter; a count of zero stops the move.
-                        aozj.CommandText = "select count(*) from IL" & drLEFT((junData), 2) & " where compid=? and junno=?"
+                        cmd전표.CommandText = "select count(*) from IL" & drLEFT((junData), 2) & " where compid=? and junno=?"
                         ' OleDb binds ? markers by position, so the il91 parameters must be
                         ' cleared before this query's two are added.
-                        aozj.Parameters.Clear()
-                        aozj.Parameters.Add("@CompID", OleDbType.Integer).Value = junData
-                        aozj.Parameters.Add("@JunNo", OleDbType.Integer).Value = mJunNo
-                        If aozj.ExecuteScalar = 0 Then
+                        cmd전표.Parameters.Clear()
+                        cmd전표.Parameters.Add("@CompID", OleDbType.Integer).Value = junData
+                        cmd전표.Parameters.Add("@JunNo", OleDbType.Integer).Value = mJunNo
+                        If cmd전표.ExecuteScalar = 0 Then
                             MsgBox("전표없슴... 오류구요.",
                             MsgBoxStyle.Critical, "")
                             Exit Sub
@@ -163,65 +163,65 @@ Partial Public Class Tio전표찾기
             ' One command is set up once and reused for every line of every slip. Because OleDb
             ' binds by position, the order of these Add calls is the order in which the values
             ' fill the statement's markers.
-            aozj = ParamConn.CreateCommand()
-            aozj.Parameters.Add("@CompID", OleDbType.Integer)
-            aozj.Parameters.Add("@grpCompID", OleDbType.Integer)
-            aozj.Parameters.Add("@YYMMDD", OleDbType.VarChar, 8)
-            aozj.Parameters.Add("@OrderNo", OleDbType.Integer)
-            aozj.Parameters.Add("@PumNo", OleDbType.Integer)
-            aozj.Parameters.Add("@covrate", OleDbType.Integer)
-            aozj.Parameters.Add("@pumNM", OleDbType.VarChar, 255)
-            aozj.Parameters.Add("@coQty", OleDbType.Decimal)
-            aozj.Parameters.Add("@coPrice", OleDbType.Decimal)
-            aozj.Parameters.Add("@포장량", OleDbType.Decimal)
-            aozj.Parameters.Add("@area", OleDbType.Decimal)
-            aozj.Parameters.Add("@coIO", OleDbType.Integer)
-            aozj.Parameters.Add("@검사", OleDbType.Integer)
-            aozj.Parameters.Add("@설비가동율", OleDbType.Decimal)
-            aozj.Parameters.Add("@작업자", OleDbType.Integer)
-            aozj.Parameters.Add("@Bigo", OleDbType.VarChar, 255)
-            aozj.Parameters.Add("@PumPath", OleDbType.VarWChar, 255)
-            aozj.Parameters.Add("@단위포장수", OleDbType.Integer)
+            cmd전표 = ParamConn.CreateCommand()
+            cmd전표.Parameters.Add("@CompID", OleDbType.Integer)
+            cmd전표.Parameters.Add("@grpCompID", OleDbType.Integer)
+            cmd전표.Parameters.Add("@YYMMDD", OleDbType.VarChar, 8)
+            cmd전표.Parameters.Add("@OrderNo", OleDbType.Integer)
+            cmd전표.Parameters.Add("@PumNo", OleDbType.Integer)
+            cmd전표.Parameters.Add("@covrate", OleDbType.Integer)
+            cmd전표.Parameters.Add("@pumNM", OleDbType.VarChar, 255)
+            cmd전표.Parameters.Add("@coQty", OleDbType.Decimal)
+            cmd전표.Parameters.Add("@coPrice", OleDbType.Decimal)
+            cmd전표.Parameters.Add("@포장량", OleDbType.Decimal)
+            cmd전표.Parameters.Add("@area", OleDbType.Decimal)
+            cmd전표.Parameters.Add("@coIO", OleDbType.Integer)
+            cmd전표.Parameters.Add("@검사", OleDbType.Integer)
+            cmd전표.Parameters.Add("@설비가동율", OleDbType.Decimal)
+            cmd전표.Parameters.Add("@작업자", OleDbType.Integer)
+            cmd전표.Parameters.Add("@Bigo", OleDbType.VarChar, 255)
+            cmd전표.Parameters.Add("@PumPath", OleDbType.VarWChar, 255)
+            cmd전표.Parameters.Add("@단위포장수", OleDbType.Integer)
 
             ' Copy pass. Rows marked 대표 or 사용중 are already refused in the validation pass,
             ' before anything is written.
             For i = 0 To .fps.RowCount - 1
                 With .fps
                     If .Cells(i, 0).Value = True AndAlso .Rows(i).Visible Then
-                        junData = SUBS(.Cells(i, apah.pos("확정_대체분개", True, True)).Text, 3, 10000000)
-                        junjunNo = CInt(drVAL(.Cells(i, apah.pos("확정_전표번호", True, True)).Text, True))
-                        junType = CInt(drVAL(.Cells(i, apah.pos("확정_전표구분", True, True)).Text, True))
-                        S_srcSheet = .Cells(i, apah.pos("확정_원시트", True, True)).Text
+                        junData = SUBS(.Cells(i, fp그리드유틸.pos("확정_대체분개", True, True)).Text, 3, 10000000)
+                        junjunNo = CInt(drVAL(.Cells(i, fp그리드유틸.pos("확정_전표번호", True, True)).Text, True))
+                        junType = CInt(drVAL(.Cells(i, fp그리드유틸.pos("확정_전표구분", True, True)).Text, True))
+                        S_srcSheet = .Cells(i, fp그리드유틸.pos("확정_원시트", True, True)).Text
                         ' Reads every line of the slip that matches CompID, JunNo and JunType from
                         ' the source year's table.
-                        aozh = New OleDbDataAdapter("Select * from IL" & drLEFT(junData, 2) & " Where CompID = ? and JunNo=? and JunType=?", ParamConn)
-                        aozh.SelectCommand.Parameters.Add("@CompID", OleDbType.Integer).Value = junData
-                        aozh.SelectCommand.Parameters.Add("@JunNo", OleDbType.Integer).Value = junjunNo
-                        aozh.SelectCommand.Parameters.Add("@JunType", OleDbType.Integer).Value = junType
-                        aozo = New DataTable
-                        aozh.Fill(aozo)
+                        da전표 = New OleDbDataAdapter("Select * from IL" & drLEFT(junData, 2) & " Where CompID = ? and JunNo=? and JunType=?", ParamConn)
+                        da전표.SelectCommand.Parameters.Add("@CompID", OleDbType.Integer).Value = junData
+                        da전표.SelectCommand.Parameters.Add("@JunNo", OleDbType.Integer).Value = junjunNo
+                        da전표.SelectCommand.Parameters.Add("@JunType", OleDbType.Integer).Value = junType
+                        dt전표 = New DataTable
+                        da전표.Fill(dt전표)
                         ' A new number in the target key is taken once per slip, so all lines of
                         ' one slip share junSub.
                         junSub = 신규시트.F신규번호(ParamConn, junDanWi, "", "", True)
-                        For r = 0 To aozo.Rows.Count - 1
-                            Dim row As DataRow = aozo.Rows(r)
+                        For r = 0 To dt전표.Rows.Count - 1
+                            Dim row As DataRow = dt전표.Rows(r)
                             ' Each line's values are copied as read, except CompID, which becomes
                             ' the target key, and grpCompID, which becomes the new slip number.
-                            aozj.Parameters("@CompID").Value = junDanWi
-                            aozj.Parameters("@grpCompID").Value = junSub
-                            aozj.Parameters("@YYMMDD").Value = row("YYMMDD")
-                            aozj.Parameters("@OrderNo").Value = row("OrderNo")
-                            aozj.Parameters("@PumNo").Value = row("PumNo")
-                            aozj.Parameters("@covrate").Value = row("covrate")
-                            aozj.Parameters("@pumNM").Value = row("pumNM")
-                            aozj.Parameters("@coQty").Value = row("coQty")
-                            aozj.Parameters("@coPrice").Value = row("coPrice")
-                            aozj.Parameters("@포장량").Value = row("포장량")
-                            aozj.Parameters("@area").Value = row("area")
-                            aozj.Parameters("@coIO").Value = row("coIO")
-                            aozj.Parameters("@검사").Value = row("검사")
-                            aozj.Parameters("@설비가동율").Value = row("설비가동율")
-                            aozj.Parameters("@작업자").Value = row("작업자")
+                            cmd전표.Parameters("@CompID").Value = junDanWi
+                            cmd전표.Parameters("@grpCompID").Value = junSub
+                            cmd전표.Parameters("@YYMMDD").Value = row("YYMMDD")
+                            cmd전표.Parameters("@OrderNo").Value = row("OrderNo")
+                            cmd전표.Parameters("@PumNo").Value = row("PumNo")
+                            cmd전표.Parameters("@covrate").Value = row("covrate")
+                            cmd전표.Parameters("@pumNM").Value = row("pumNM")
+                            cmd전표.Parameters("@coQty").Value = row("coQty")
+                            cmd전표.Parameters("@coPrice").Value = row("coPrice")
+                            cmd전표.Parameters("@포장량").Value = row("포장량")
+                            cmd전표.Parameters("@area").Value = row("area")
+                            cmd전표.Parameters("@coIO").Value = row("coIO")
+                            cmd전표.Parameters("@검사").Value = row("검사")
+                            cmd전표.Parameters("@설비가동율").Value = row("설비가동율")
+                            cmd전표.Parameters("@작업자").Value = row("작업자")
                             With ILB
                                 ' Bigo is decoded into ILB, given the current time stamp and a 검수량
                                 ' of 0, then encoded again, so a moved line carries no inspected
@@ -229,14 +229,14 @@ Partial Public Class Tio전표찾기
                                 .Decoding(CStr(row("Bigo")))
                                 .TimeStamp = util.TimeStamp()
                                 .검수량 = 0
-                                aozj.Parameters("@Bigo").Value = .Encoding()
+                                cmd전표.Parameters("@Bigo").Value = .Encoding()
                             End With
-                            aozj.Parameters("@PumPath").Value = row("PumPath")
-                            aozj.Parameters("@단위포장수").Value = row("단위포장수")
+                            cmd전표.Parameters("@PumPath").Value = row("PumPath")
+                            cmd전표.Parameters("@단위포장수").Value = row("단위포장수")
                             ' The statement goes to the IL table for the target key and is rebuilt
                             ' for every line, although its text is the same each time.
-                            aozj.CommandText = "Update IL" & drLEFT(junDanWi, 2) & " set " & REPL("JUNno,SUBno,YYMMDD,OrderNo,PumNo,covrate,pumNM,coQty,coPrice,포장량,area,coIO,검사,설비가동율,작업자,Bigo,PumPath,단위포장수", 17) & "=?," & "" & " where " & "CompID=? And JunNo = ? and SubNo = ?"
-                            aozj.ExecuteNonQuery()
+                            cmd전표.CommandText = "Update IL" & drLEFT(junDanWi, 2) & " set " & REPL("JUNno,SUBno,YYMMDD,OrderNo,PumNo,covrate,pumNM,coQty,coPrice,포장량,area,coIO,검사,설비가동율,작업자,Bigo,PumPath,단위포장수", 17) & "=?," & "" & " where " & "CompID=? And JunNo = ? and SubNo = ?"
+                            cmd전표.ExecuteNonQuery()
                         Next
                         ' Writes one log entry per slip, pairing the source key, number and sheet
                         ' with the target key and new number.

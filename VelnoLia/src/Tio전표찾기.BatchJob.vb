@@ -32,7 +32,7 @@ Partial Public Class Tio전표찾기
             ' count matches.
             If Me.fps.Cells(행, 0).Value = True Then
                 If Me.fps.Rows(행).Visible Then
-                    mJunNo = util.drVAL(Me.fps.Cells(행, apah.pos("전표번호", True, True)).Text, True)
+                    mJunNo = util.drVAL(Me.fps.Cells(행, fp그리드유틸.pos("전표번호", True, True)).Text, True)
                     jarr.Add(mJunNo)
                 End If
             End If
@@ -63,7 +63,7 @@ Partial Public Class Tio전표찾기
             If Me.fps.Cells(행, 0).Value = True Then
                 If Me.fps.Rows(행).Visible Then
                     '전표 상태점검
-                    If Me.fps.Cells(행, apah.pos("접수여부", True, True)).Value = True Then
+                    If Me.fps.Cells(행, fp그리드유틸.pos("접수여부", True, True)).Value = True Then
                         ' When 접수여부 is ticked, the batch stops here before any query runs for
                         ' this row.
                         MsgBox("하회선 처리구분이 되지 않았습니다")
@@ -72,13 +72,13 @@ Partial Public Class Tio전표찾기
 
                     ' str접수 is bound to most ? parameters below, and util.drLEFT(str접수, 2) is
                     ' appended to the TIOSUBPORT and TIOSHEETSUB table names.
-                    str접수 = util.SUBS(Me.fps.Cells(행, apah.pos("접수일시", True, True)).Text, 3, 10000000)
-                    순번 = util.drVAL(Me.fps.Cells(행, apah.pos("순번", True, True)).Text, True)
-                    상대전표 = util.drVAL(Me.fps.Cells(행, apah.pos("상대전표", True, True)).Text, True)
-                    하회선 = util.drVAL(Me.fps.Cells(행, apah.pos("하회선", True, True)).Text, True)
-                    str예약 = Me.fps.Cells(행, apah.pos("예약구분", True, True)).Text
+                    str접수 = util.SUBS(Me.fps.Cells(행, fp그리드유틸.pos("접수일시", True, True)).Text, 3, 10000000)
+                    순번 = util.drVAL(Me.fps.Cells(행, fp그리드유틸.pos("순번", True, True)).Text, True)
+                    상대전표 = util.drVAL(Me.fps.Cells(행, fp그리드유틸.pos("상대전표", True, True)).Text, True)
+                    하회선 = util.drVAL(Me.fps.Cells(행, fp그리드유틸.pos("하회선", True, True)).Text, True)
+                    str예약 = Me.fps.Cells(행, fp그리드유틸.pos("예약구분", True, True)).Text
 
-                    진행상태 = util.drVAL(Me.fps.Cells(행, apah.pos("진행상태", True, True)).Text, True)
+                    진행상태 = util.drVAL(Me.fps.Cells(행, fp그리드유틸.pos("진행상태", True, True)).Text, True)
                     ' The state defaults to "2". Only cases 22 and 23, and case 19 with a 하회선
                     ' above 0, change it to "3" and put 하회선 in place of 상대전표. For example,
                     ' state 19 with 하회선 7 gives "3" and 상대전표 7, while 하회선 0 keeps "2" and
@@ -192,18 +192,18 @@ Partial Public Class Tio전표찾기
                     str요청 = ""
 
                     '서브작업처리 미처리 건 조회
-                    Me.aozh = New OleDb.OleDbDataAdapter( _
+                    Me.da전표 = New OleDb.OleDbDataAdapter( _
                                         "select sjazrljup From TIOSUBPORT" & util.drLEFT(str접수, 2) & _
                                        " WHere sjazrljup=?" & _
                                        " And sjazrljuno=" & 순번.ToString & _
                                        " And sjatously=" & 상대전표.ToString & _
                                        " And sjatousa Is Null", _
                                        ParamConn)
-                    Me.aozh.SelectCommand.Parameters.AddWithValue("?", str접수)
+                    Me.da전표.SelectCommand.Parameters.AddWithValue("?", str접수)
                     dt = New DataTable
                     ' Each row returned here is one target: TIOSUBPORT rows for this slip and
                     ' 상대전표 that have no sjatousa yet.
-                    Me.aozh.Fill(dt)
+                    Me.da전표.Fill(dt)
 
                     ' 대상건수 goes up by one per target row, and 처리건수 adds the rows each update
                     ' actually changed. For example, three targets whose updates change 1, 1
@@ -242,16 +242,16 @@ Partial Public Class Tio전표찾기
 
                     ' Unlike the query above, this one ignores sjatousa and selects every row
                     ' for this slip whose sjazrlchulno is set.
-                    Me.aozh = New OleDb.OleDbDataAdapter( _
+                    Me.da전표 = New OleDb.OleDbDataAdapter( _
                                                      "select sjazrlchulno From TIOSUBPORT" & util.drLEFT(str접수, 2) & _
                                                     " WHere sjazrljup=?" & _
                                                     " And sjazrljuno=" & 순번.ToString & _
                                                     " And sjatously=" & 상대전표.ToString & _
                                                     " And sjazrlchulno Is Not Null", _
                                                     ParamConn)
-                    Me.aozh.SelectCommand.Parameters.AddWithValue("?", str접수)
+                    Me.da전표.SelectCommand.Parameters.AddWithValue("?", str접수)
                     dt = New DataTable
-                    Me.aozh.Fill(dt)
+                    Me.da전표.Fill(dt)
 
                     '접수의뢰구간 위치 찾기
                     sjazrlchulno = ""

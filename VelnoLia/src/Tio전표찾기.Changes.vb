@@ -15,12 +15,12 @@ Partial Public Class Tio전표찾기
     Dim aozv, aozw, aozx As DataTable
 
     Dim apal As Boolean
-    Dim apam As Integer
+    Dim n사원코드 As Integer
     ''' <summary>
-    ''' apam and apan keep the employee and customer ids picked in the lookup dialogs; the change
+    ''' n사원코드 and n거래처코드 keep the employee and customer ids picked in the lookup dialogs; the change
     ''' buttons later pass them to F사원변경 and F거래처변경.
     ''' </summary>
-    Dim apan As Integer
+    Dim n거래처코드 As Integer
 
     ''' <summary>
     ''' Copies one shop's matching TIOD1 standing-order lines into TIOD2 as a single voucher with
@@ -30,12 +30,12 @@ Partial Public Class Tio전표찾기
     Private Sub apch(ByVal shopno As Integer, ByVal conn As OleDb.OleDbConnection, ByVal conn_s As OleDb.OleDbConnection, ByRef seq順 As Integer)
         ' Picks gubun '1' rows of this shop whose Mydate is on or before mDate and whose weekday
         ' part equals the value taken from mDate.
-        aozh = New OleDb.OleDbDataAdapter($"select * from TIOD1  where gubun='1'  and datepart('w',Mydate)={drLEFT(mDate, 2)} and Mydate<='{mDate}' and  shopno={shopno} ", conn)
-        aozo = New DataTable
-        aozh.Fill(aozo)
+        da전표 = New OleDb.OleDbDataAdapter($"select * from TIOD1  where gubun='1'  and datepart('w',Mydate)={drLEFT(mDate, 2)} and Mydate<='{mDate}' and  shopno={shopno} ", conn)
+        dt전표 = New DataTable
+        da전표.Fill(dt전표)
         ' With no source rows, nothing is written and the closing day-total, balance and log calls
         ' are skipped too.
-        If aozo.Rows.Count = 0 Then Exit Sub
+        If dt전표.Rows.Count = 0 Then Exit Sub
 
         Dim ttio As New TIOSHEET
         ' One number is fetched before the loop, so every inserted line shares the same newno and
@@ -60,23 +60,23 @@ Partial Public Class Tio전표찾기
 
         ' OLE DB binds "?" placeholders by position, not by name, so these 16 parameters must stay
         ' in the same order as the columns after yy and gubun in the INSERT below.
-        aozj = conn_s.CreateCommand
-        aozj.Parameters.Add("@newno", OleDb.OleDbType.Integer)
-        aozj.Parameters.Add("@orde", OleDb.OleDbType.Integer)
-        aozj.Parameters.Add("@mydate", OleDb.OleDbType.VarChar, 8)
-        aozj.Parameters.Add("@shosid", OleDb.OleDbType.Integer)
-        aozj.Parameters.Add("@wh_section", OleDb.OleDbType.Integer)
-        aozj.Parameters.Add("@wh_cate", OleDb.OleDbType.Integer)
-        aozj.Parameters.Add("@bigo", OleDb.OleDbType.VarChar, 255)
-        aozj.Parameters.Add("@su", OleDb.OleDbType.Decimal)
-        aozj.Parameters.Add("@gong", OleDb.OleDbType.Decimal)
-        aozj.Parameters.Add("@vat", OleDb.OleDbType.Decimal)
-        aozj.Parameters.Add("@dan", OleDb.OleDbType.Decimal)
-        aozj.Parameters.Add("@clsno", OleDb.OleDbType.Integer)
-        aozj.Parameters.Add("@prnt", OleDb.OleDbType.Integer)
-        aozj.Parameters.Add("@fixwhD", OleDb.OleDbType.Decimal)
-        aozj.Parameters.Add("@bigoNULL", OleDb.OleDbType.VarChar, 255)
-        aozj.Parameters.Add("@flag", OleDb.OleDbType.Integer)
+        cmd전표 = conn_s.CreateCommand
+        cmd전표.Parameters.Add("@newno", OleDb.OleDbType.Integer)
+        cmd전표.Parameters.Add("@orde", OleDb.OleDbType.Integer)
+        cmd전표.Parameters.Add("@mydate", OleDb.OleDbType.VarChar, 8)
+        cmd전표.Parameters.Add("@shosid", OleDb.OleDbType.Integer)
+        cmd전표.Parameters.Add("@wh_section", OleDb.OleDbType.Integer)
+        cmd전표.Parameters.Add("@wh_cate", OleDb.OleDbType.Integer)
+        cmd전표.Parameters.Add("@bigo", OleDb.OleDbType.VarChar, 255)
+        cmd전표.Parameters.Add("@su", OleDb.OleDbType.Decimal)
+        cmd전표.Parameters.Add("@gong", OleDb.OleDbType.Decimal)
+        cmd전표.Parameters.Add("@vat", OleDb.OleDbType.Decimal)
+        cmd전표.Parameters.Add("@dan", OleDb.OleDbType.Decimal)
+        cmd전표.Parameters.Add("@clsno", OleDb.OleDbType.Integer)
+        cmd전표.Parameters.Add("@prnt", OleDb.OleDbType.Integer)
+        cmd전표.Parameters.Add("@fixwhD", OleDb.OleDbType.Decimal)
+        cmd전표.Parameters.Add("@bigoNULL", OleDb.OleDbType.VarChar, 255)
+        cmd전표.Parameters.Add("@flag", OleDb.OleDbType.Integer)
 
         Dim i순 As Integer
         Dim idx거래처 As Integer
@@ -86,8 +86,8 @@ Partial Public Class Tio전표찾기
         Dim 품목명 As String
         Dim 규격 As String
 
-        For i As Integer = 0 To aozo.Rows.Count - 1
-            Dim dr As DataRow = aozo.Rows(i)
+        For i As Integer = 0 To dt전표.Rows.Count - 1
+            Dim dr As DataRow = dt전표.Rows(i)
             rShopno = CInt(dr("shopno"))
             orde = CInt(dr("orde"))
             clsno = CInt(dr("clsno"))
@@ -137,28 +137,28 @@ Partial Public Class Tio전표찾기
                 ' i순 numbers the lines of this voucher from 1, while seq順 keeps counting across
                 ' calls.
                 i순 += 1
-                aozj.Parameters("@mydate").Value = mDate
-                aozj.Parameters("@newno").Value = newno
-                aozj.Parameters("@orde").Value = i순
-                aozj.Parameters("@shosid").Value = rShopno
-                aozj.Parameters("@wh_section").Value = gesid
-                aozj.Parameters("@wh_cate").Value = shosid
-                aozj.Parameters("@bigo").Value = bigoNULL
-                aozj.Parameters("@su").Value = 수량
-                aozj.Parameters("@gong").Value = 공급가
-                aozj.Parameters("@vat").Value = 부가세
-                aozj.Parameters("@dan").Value = 단가
-                aozj.Parameters("@clsno").Value = ii입고창고
-                aozj.Parameters("@prnt").Value = 0
-                aozj.Parameters("@fixwhD").Value = 0
+                cmd전표.Parameters("@mydate").Value = mDate
+                cmd전표.Parameters("@newno").Value = newno
+                cmd전표.Parameters("@orde").Value = i순
+                cmd전표.Parameters("@shosid").Value = rShopno
+                cmd전표.Parameters("@wh_section").Value = gesid
+                cmd전표.Parameters("@wh_cate").Value = shosid
+                cmd전표.Parameters("@bigo").Value = bigoNULL
+                cmd전표.Parameters("@su").Value = 수량
+                cmd전표.Parameters("@gong").Value = 공급가
+                cmd전표.Parameters("@vat").Value = 부가세
+                cmd전표.Parameters("@dan").Value = 단가
+                cmd전표.Parameters("@clsno").Value = ii입고창고
+                cmd전표.Parameters("@prnt").Value = 0
+                cmd전표.Parameters("@fixwhD").Value = 0
                 ' A fresh timestamp is set on the shared IL91_BIGO2 before each encoding, so each
                 ' line gets its own encoded bigoNULL value.
                 bi.TimeStamp = TimeStamp()
                 bi.PDA_엑셀변환표식 = "0"
-                aozj.Parameters("@bigoNULL").Value = bi.Encoding
-                aozj.Parameters("@flag").Value = 0
+                cmd전표.Parameters("@bigoNULL").Value = bi.Encoding
+                cmd전표.Parameters("@flag").Value = 0
 
-                With aozj
+                With cmd전표
                     .CommandText = $"
                 insert into TIOD2 
 (yy,gubun,newno,orde,mydate,shosid,wh_section,wh_cate,bigo,su,gong ,vat,dan,clsno,prnt,fixwhD, bigoNULL, flag)
@@ -203,7 +203,7 @@ Partial Public Class Tio전표찾기
         s거래처pk순 = ""
         ' Rows whose key is 0 or blank are skipped, so i선택건수 counts only real customers.
         For i As Integer = 0 To fps.RowCount - 1
-            i거래처PK = CInt(drVAL(fps.Cells(i, apah.pos("거래처pk")).Text))
+            i거래처PK = CInt(drVAL(fps.Cells(i, fp그리드유틸.pos("거래처pk")).Text))
             If fps.Cells(i, 0).Value = True AndAlso fps.Rows(i).Visible = True AndAlso i거래처PK > 0 Then
                 s거래처pk순 &= i거래처PK & ","
                 i선택건수 += 1
@@ -260,7 +260,7 @@ Partial Public Class Tio전표찾기
             If fps.Cells(i, 0).Value = True AndAlso fps.Rows(i).Visible = True Then
                 ' Unlike the scheduled-deal path, a row whose key is 0 is still added to the list
                 ' here.
-                fk대상전표 = CInt(drVAL(fps.Cells(i, apah.pos("거래처pk")).Text))
+                fk대상전표 = CInt(drVAL(fps.Cells(i, fp그리드유틸.pos("거래처pk")).Text))
                 alist.Add(fk대상전표)
                 sqlWHERE &= fk대상전표 & ","
             End If
@@ -327,9 +327,9 @@ Partial Public Class Tio전표찾기
     Private Sub bt거래처변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래처변경.Click
         If Not F변경가능검사(True) Then Exit Sub
 
-        ' apan is whatever the last customer lookup returned, which can be 0 when that lookup
+        ' n거래처코드 is whatever the last customer lookup returned, which can be 0 when that lookup
         ' picked nothing.
-        F거래처변경(apan, tb거래처.Text)
+        F거래처변경(n거래처코드, tb거래처.Text)
         bt검색_Click(sender, e)
     End Sub
 
@@ -350,7 +350,7 @@ Partial Public Class Tio전표찾기
     Private Sub bt사원변경_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt사원변경.Click
         If Not F변경가능검사(True) Then Exit Sub
 
-        F사원변경(apam, tb사원.Text)
+        F사원변경(n사원코드, tb사원.Text)
         bt검색_Click(sender, e)
     End Sub
 
@@ -395,17 +395,17 @@ Partial Public Class Tio전표찾기
         ' the Enter key path, which clears it first, calls with False.
         A = G_EDIT(0, tb거래처.Text, , apal)
         apal = True
-        ' apan is overwritten even when nothing was picked, but the text box changes only for a
+        ' n거래처코드 is overwritten even when nothing was picked, but the text box changes only for a
         ' positive id.
-        apan = CInt(A(0))
-        If apan > 0 Then tb거래처.Text = A(1)
+        n거래처코드 = CInt(A(0))
+        If n거래처코드 > 0 Then tb거래처.Text = A(1)
     End Sub
 
     Private Sub bt사원_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt사원.Click
         Dim A As String()
         A = S_EDIT(0, tb사원.Text)
-        apam = CInt(A(0))
-        If apam > 0 Then tb사원.Text = A(1)
+        n사원코드 = CInt(A(0))
+        If n사원코드 > 0 Then tb사원.Text = A(1)
     End Sub
 
     Private Sub tb거래처_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb거래처.GotFocus

@@ -15,7 +15,7 @@ Partial Public Class Tio전표찾기
 
                     ' Types not listed here still add to the total but to no type count, so they
                     ' make the selection count as mixed.
-                    Select Case CInt(drVAL(fps.Cells(I, apah.pos("전표종류")).Text))
+                    Select Case CInt(drVAL(fps.Cells(I, fp그리드유틸.pos("전표종류")).Text))
                         Case eTableCode.입고 : 배포건수 += 1
                         Case eTableCode.출하 : 출하건수 += 1
                         Case eTableCode.발주 : 발주건수 += 1
@@ -108,14 +108,14 @@ Partial Public Class Tio전표찾기
             MsgBox("발수신 변경은 한 건만 선택하여 가능합니다.") : Exit Sub
         End If
 
-        bfr = SUBS(fps.Cells(mrow, apah.pos("코드")).Text, 3)
-        mKind = drVAL(fps.Cells(mrow, apah.pos("전표종류")).Text) : mJunNo = drVAL(fps.Cells(mrow, apah.pos("전표번호")).Text) : p거래처코드 = drVAL(fps.Cells(mrow, apah.pos("거래처코드")).Text)
+        bfr = SUBS(fps.Cells(mrow, fp그리드유틸.pos("코드")).Text, 3)
+        mKind = drVAL(fps.Cells(mrow, fp그리드유틸.pos("전표종류")).Text) : mJunNo = drVAL(fps.Cells(mrow, fp그리드유틸.pos("전표번호")).Text) : p거래처코드 = drVAL(fps.Cells(mrow, fp그리드유틸.pos("거래처코드")).Text)
 
         Dim frm As New LanlaBex
         frm.pkind = mKind
         frm.p청구 = p거래처코드
-        frm.p발신 = drVAL(fps.Cells(mrow, apah.pos("시스템")).Text)
-        frm.p수신 = drVAL(fps.Cells(mrow, apah.pos("수신")).Text)
+        frm.p발신 = drVAL(fps.Cells(mrow, fp그리드유틸.pos("시스템")).Text)
+        frm.p수신 = drVAL(fps.Cells(mrow, fp그리드유틸.pos("수신")).Text)
 
         ' If the dialog is cancelled, nothing is written, logged or refreshed.
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then

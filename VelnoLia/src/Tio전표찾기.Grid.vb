@@ -5,7 +5,7 @@ Partial Public Class Tio전표찾기
     ''' Saved window layout, trimmed of trailing blanks; an empty value makes F그리드정의 fall back to the
     ''' default type.
     ''' </summary>
-    Dim apak As String
+    Dim s폼조정저장값 As String
     ''' <summary>
     ''' Builds the grid's column definitions from the 010품목 template, then applies the saved or
     ''' default widths and options, the check-box columns, the skin and the protection settings, in
@@ -25,10 +25,10 @@ Partial Public Class Tio전표찾기
         '
         If Not FreeFormUtil.CHK_FORM(열, fs.GetUpperBound(0), templ, "") Then Exit Sub
         '
-        apah = New fp유틸(Me.Fp) : mCol = apah : pVal = apah : xp = apah : u = apah : fp유틸 = apah : fpsCols = apah
+        fp그리드유틸 = New fp유틸(Me.Fp) : mCol = fp그리드유틸 : pVal = fp그리드유틸 : xp = fp그리드유틸 : u = fp그리드유틸 : fp유틸 = fp그리드유틸 : fpsCols = fp그리드유틸
         ' Rows 0 and 1 are always date and status; template columns start at row 2, so the array
         ' needs 열 + 2 rows.
-        With apah
+        With fp그리드유틸
             .spFIELD = New String(열 + 1, 4) {}
             .spFIELD(0, 0) = "일자"
             .spFIELD(0, 1) = "" : .spFIELD(0, 2) = ""
@@ -99,13 +99,13 @@ Partial Public Class Tio전표찾기
 
         End With
 
-        apak = cfgRead("전표찾기창폼조정", "", "").TrimEnd
-        If apak = "" Then
-            apaf = cfgRead("전표찾기용", "전표찾기기본타입", "")
+        s폼조정저장값 = cfgRead("전표찾기창폼조정", "", "").TrimEnd
+        If s폼조정저장값 = "" Then
+            s폼배치 = cfgRead("전표찾기용", "전표찾기기본타입", "")
             ' Chars 1-4, 5-8, 9-13 and 14-18 of the layout string go to F폼조정_독립; column widths
             ' start at character 19.
-            F폼조정_독립(Me, drVAL(SUBS(apaf, 9, 5), True), drVAL(SUBS(apaf, 14, 5), True), drVAL(SUBS(apaf, 5, 4), True), drVAL(SUBS(apaf, 1, 4), True), False)
-            폭설정 = SUBS(apaf, 19, 10000000)
+            F폼조정_독립(Me, drVAL(SUBS(s폼배치, 9, 5), True), drVAL(SUBS(s폼배치, 14, 5), True), drVAL(SUBS(s폼배치, 5, 4), True), drVAL(SUBS(s폼배치, 1, 4), True), False)
+            폭설정 = SUBS(s폼배치, 19, 10000000)
             '
             fps.Columns(0).Width = 44
             ' In the default layout, columns 0 and 1 get fixed widths and column 0 cannot be
@@ -120,18 +120,18 @@ Partial Public Class Tio전표찾기
             Next
             옵션 = SUBS(폭설정, (fps.Columns.Count - 1) * 3 + 1, 10000000)
 
-        Else : apaf = apak
+        Else : s폼배치 = s폼조정저장값
             ' A saved layout stores a width for every column, starting at column 0, and sorting is
             ' enabled on every column except 치수.
-            F폼조정_독립(Me, drVAL(SUBS(apaf, 9, 5), True), drVAL(SUBS(apaf, 14, 5), True), drVAL(SUBS(apaf, 5, 4), True), drVAL(SUBS(apaf, 1, 4), True), False)
+            F폼조정_독립(Me, drVAL(SUBS(s폼배치, 9, 5), True), drVAL(SUBS(s폼배치, 14, 5), True), drVAL(SUBS(s폼배치, 5, 4), True), drVAL(SUBS(s폼배치, 1, 4), True), False)
             '
-            폭설정 = SUBS(apaf, 19, 10000000)
+            폭설정 = SUBS(s폼배치, 19, 10000000)
             ' With 10 columns, the widths fill characters 1-30 and the options begin at character
             ' 31.
             For i = 0 To fps.Columns.Count - 1
                 j = drVAL(SUBS(폭설정, i * 3 + 1, 3), True)
                 fps.Columns(i).Width = IIf(j = 0, 50, j)
-                If i <> apah.pos("치수", True, True) Then fps.Columns(i).AllowAutoSort = True
+                If i <> fp그리드유틸.pos("치수", True, True) Then fps.Columns(i).AllowAutoSort = True
             Next i
             옵션 = SUBS(폭설정, fps.Columns.Count * 3 + 1, 10000000)
 
@@ -155,7 +155,7 @@ Partial Public Class Tio전표찾기
         '
         fps.Columns(0, fps.Columns.Count - 1).Visible = True
         ' Hides 수정전표 and every column after it.
-        fps.Columns(apah.pos("수정전표", True, True), fps.Columns.Count - 1).Visible = False
+        fps.Columns(fp그리드유틸.pos("수정전표", True, True), fps.Columns.Count - 1).Visible = False
         ' Every column is set black first, so the red set on 중요 and 결번 below must come after this
         ' line.
         fps.Columns(0, fps.Columns.Count - 1).ForeColor = Color.Black
@@ -166,26 +166,26 @@ Partial Public Class Tio전표찾기
         체크박스셀타입5.TextFalse = ""
         ' The ledger, important and missing-number columns are unlocked, so their check boxes stay
         ' editable after the sheet is protected and locked by default below.
-        fps.Columns(apah.pos("원장", True, True)).CellType = 체크박스셀타입5
-        fps.Columns(apah.pos("원장", True, True)).Locked = False
-        fps.Columns(apah.pos("원장", True, True)).Width = 50
+        fps.Columns(fp그리드유틸.pos("원장", True, True)).CellType = 체크박스셀타입5
+        fps.Columns(fp그리드유틸.pos("원장", True, True)).Locked = False
+        fps.Columns(fp그리드유틸.pos("원장", True, True)).Width = 50
         '
         Dim 체크박스셀타입2 As New FarPoint.Win.Spread.CellType.CheckBoxCellType
         체크박스셀타입2.ThreeState = False
         체크박스셀타입2.TextTrue = "중요전표여부체크박스"
         체크박스셀타입2.TextFalse = ""
         ' 중요 keeps its current width; only 원장 is forced to 50.
-        fps.Columns(apah.pos("중요", True, True)).ForeColor = Color.Red
-        fps.Columns(apah.pos("중요", True, True)).CellType = 체크박스셀타입2
-        fps.Columns(apah.pos("중요", True, True)).Locked = False
+        fps.Columns(fp그리드유틸.pos("중요", True, True)).ForeColor = Color.Red
+        fps.Columns(fp그리드유틸.pos("중요", True, True)).CellType = 체크박스셀타입2
+        fps.Columns(fp그리드유틸.pos("중요", True, True)).Locked = False
         '
         Dim 체크박스셀타입4 As New FarPoint.Win.Spread.CellType.CheckBoxCellType
         체크박스셀타입4.ThreeState = False
         체크박스셀타입4.TextTrue = "결번여부체크박스"
         체크박스셀타입4.TextFalse = ""
-        fps.Columns(apah.pos("결번", True, True)).ForeColor = Color.Red
-        fps.Columns(apah.pos("결번", True, True)).CellType = 체크박스셀타입4
-        fps.Columns(apah.pos("결번", True, True)).Locked = False
+        fps.Columns(fp그리드유틸.pos("결번", True, True)).ForeColor = Color.Red
+        fps.Columns(fp그리드유틸.pos("결번", True, True)).CellType = 체크박스셀타입4
+        fps.Columns(fp그리드유틸.pos("결번", True, True)).Locked = False
 
         Fp.VerticalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.AsNeeded
         Fp.HorizontalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.AsNeeded

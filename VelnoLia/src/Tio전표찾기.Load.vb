@@ -33,7 +33,7 @@ Partial Public Class Tio전표찾기
     ''' Settings string to compare against when closing; if the newly built string equals it,
     ''' nothing is written.
     ''' </summary>
-    Private apaf As String
+    Private s폼배치 As String
 
 #Region " Windows 폼 디자이너에서 생성한 코드 "
 
@@ -68,7 +68,7 @@ Partial Public Class Tio전표찾기
         s += util.StrIF(ctm간단한화면구성.Checked, "", "")
         s += util.StrIF(ck개별거래처.Checked, "", "")
         ' The configuration is written only when the layout or options changed.
-        If apaf <> s Then
+        If s폼배치 <> s Then
             util.cfg("", s)
         End If
         util.fpSpread폰트(Fp, fps, "", "")

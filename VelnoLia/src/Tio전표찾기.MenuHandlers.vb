@@ -57,36 +57,36 @@ Partial Public Class Tio전표찾기
 
         ' mCode, mJunNo and apag are taken from the source row here and stay set on the form after
         ' the handler ends.
-        mCode = util.SUBS(fps.Cells(R, apah.pos("매출번호", True, True)).Text, 3, 10000000)
-        mJunNo = CInt(util.drVAL(fps.Cells(R, apah.pos("전표번호", True, True)).Text, True))
-        apag = fps.Cells(R, apah.pos("비고", True, True)).Text
+        mCode = util.SUBS(fps.Cells(R, fp그리드유틸.pos("매출번호", True, True)).Text, 3, 10000000)
+        mJunNo = CInt(util.drVAL(fps.Cells(R, fp그리드유틸.pos("전표번호", True, True)).Text, True))
+        apag = fps.Cells(R, fp그리드유틸.pos("비고", True, True)).Text
 
-        stGUBUN = fps.Cells(R, apah.pos("구분", True, True)).Text
+        stGUBUN = fps.Cells(R, fp그리드유틸.pos("구분", True, True)).Text
         If stGUBUN = "수주" Or stGUBUN = "매품" Then MsgBox("수주 매품은 복제할수 없습니다 !") : Exit Sub
 
-        aozj = ParamConn.CreateCommand
+        cmd전표 = ParamConn.CreateCommand
         ' A matching row in the plain tbl매출 table means the voucher was already transferred to a
         ' customer, and such vouchers cannot be copied.
-        aozj.CommandText = "Select * from tbl매출 where 매출번호= ? and  전표번호=" & mJunNo
-        aozj.Parameters.AddWithValue("@매출번호", mCode)
+        cmd전표.CommandText = "Select * from tbl매출 where 매출번호= ? and  전표번호=" & mJunNo
+        cmd전표.Parameters.AddWithValue("@매출번호", mCode)
 
-        aozn = aozj.ExecuteReader
-        If aozn.Read Then
+        rd전표 = cmd전표.ExecuteReader
+        If rd전표.Read Then
             MsgBox(" 이미 거래처에로 매출이 이관된 매출 입니다.      " & vbCrLf &
-                 "초기 전표 입력( " & aozn("거래처명") & " )     " & vbCrLf &
-                 "보조 전표 입력( " & util.NullToStr(aozn("보조전표거래처명")) & " )" & vbCrLf &
+                 "초기 전표 입력( " & rd전표("거래처명") & " )     " & vbCrLf &
+                 "보조 전표 입력( " & util.NullToStr(rd전표("보조전표거래처명")) & " )" & vbCrLf &
                  "이관된 매출은 복제할수 없습니다." & vbCrLf &
                  "전표를 확인하여 주십시오.", MsgBoxStyle.Critical, "확인")
-            ' The reader is closed on both paths because aozj is reused for ExecuteScalar next.
-            aozn.Close()
+            ' The reader is closed on both paths because cmd전표 is reused for ExecuteScalar next.
+            rd전표.Close()
             Exit Sub
         End If
-        aozn.Close()
+        rd전표.Close()
 
         ' Sales lines are kept in tables named tbl매출 plus the first two characters of mCode, so
         ' the voucher must exist in its own table.
-        aozj.CommandText = "select count(*) from tbl매출" & util.drLEFT(mCode, 2) & " where 매출번호= ? and 전표번호=" & mJunNo
-        If aozj.ExecuteScalar = 0 Then MsgBox("매출테이블에 전표가 없습니다 !!", MsgBoxStyle.Critical, "확인") : Exit Sub
+        cmd전표.CommandText = "select count(*) from tbl매출" & util.drLEFT(mCode, 2) & " where 매출번호= ? and 전표번호=" & mJunNo
+        If cmd전표.ExecuteScalar = 0 Then MsgBox("매출테이블에 전표가 없습니다 !!", MsgBoxStyle.Critical, "확인") : Exit Sub
 
         ' The copy is written to the table picked by the target date's first two characters, so
         ' that prefix must match the source's.
@@ -96,84 +96,84 @@ Partial Public Class Tio전표찾기
         Dim O As New IL91_BIGO2
         Dim mSEQ, 전표번호, mSEQ1, i As Integer
 
-        aozj = ParamConn.CreateCommand
+        cmd전표 = ParamConn.CreateCommand
         ' OLE DB binds the ? markers by position, so these parameters must be added in the same
         ' order as the column list in the INSERT below. They are added once and only their values
         ' change for each line.
-        aozj.Parameters.Add("@SEQ1", OleDbType.Integer)
-        aozj.Parameters.Add("@SEQ2", OleDbType.Integer)
-        aozj.Parameters.Add("@JUNDATE", OleDbType.VarChar, 8)
-        aozj.Parameters.Add("@PNTCUSTCODE", OleDbType.Integer)
-        aozj.Parameters.Add("@CUSTCODE", OleDbType.Integer)
-        aozj.Parameters.Add("@CUSTDANGA", OleDbType.Integer)
-        aozj.Parameters.Add("@ITEMNAME", OleDbType.VarChar, 255)
-        aozj.Parameters.Add("@QTY", OleDbType.Decimal)
-        aozj.Parameters.Add("@DANGA", OleDbType.Decimal)
-        aozj.Parameters.Add("@SANGWOL", OleDbType.Decimal)
-        aozj.Parameters.Add("@GONGDAN", OleDbType.Decimal)
-        aozj.Parameters.Add("@IOJPFLAG", OleDbType.Integer)
-        aozj.Parameters.Add("@DCSU", OleDbType.Integer)
-        aozj.Parameters.Add("@CHULGODANGA", OleDbType.Decimal)
-        aozj.Parameters.Add("@JEPUMBIGO", OleDbType.VarChar, 255)
-        aozj.Parameters.Add("@SNO", OleDbType.Integer)
+        cmd전표.Parameters.Add("@SEQ1", OleDbType.Integer)
+        cmd전표.Parameters.Add("@SEQ2", OleDbType.Integer)
+        cmd전표.Parameters.Add("@JUNDATE", OleDbType.VarChar, 8)
+        cmd전표.Parameters.Add("@PNTCUSTCODE", OleDbType.Integer)
+        cmd전표.Parameters.Add("@CUSTCODE", OleDbType.Integer)
+        cmd전표.Parameters.Add("@CUSTDANGA", OleDbType.Integer)
+        cmd전표.Parameters.Add("@ITEMNAME", OleDbType.VarChar, 255)
+        cmd전표.Parameters.Add("@QTY", OleDbType.Decimal)
+        cmd전표.Parameters.Add("@DANGA", OleDbType.Decimal)
+        cmd전표.Parameters.Add("@SANGWOL", OleDbType.Decimal)
+        cmd전표.Parameters.Add("@GONGDAN", OleDbType.Decimal)
+        cmd전표.Parameters.Add("@IOJPFLAG", OleDbType.Integer)
+        cmd전표.Parameters.Add("@DCSU", OleDbType.Integer)
+        cmd전표.Parameters.Add("@CHULGODANGA", OleDbType.Decimal)
+        cmd전표.Parameters.Add("@JEPUMBIGO", OleDbType.VarChar, 255)
+        cmd전표.Parameters.Add("@SNO", OleDbType.Integer)
 
         For R = 0 To F.MARR.Length - 1
 
             ' Every pass reads row C, so each selected customer receives a copy of the same source
             ' voucher.
-            mCode = util.SUBS(fps.Cells(C, apah.pos("매출번호", True, True)).Text, 3, 10000000)
-            mSEQ = CInt(util.drVAL(fps.Cells(C, apah.pos("일련번호", True, True)).Text, True))
-            전표번호 = CInt(util.drVAL(fps.Cells(C, apah.pos("전표번호", True, True)).Text, True))
+            mCode = util.SUBS(fps.Cells(C, fp그리드유틸.pos("매출번호", True, True)).Text, 3, 10000000)
+            mSEQ = CInt(util.drVAL(fps.Cells(C, fp그리드유틸.pos("일련번호", True, True)).Text, True))
+            전표번호 = CInt(util.drVAL(fps.Cells(C, fp그리드유틸.pos("전표번호", True, True)).Text, True))
 
             ' The same 매출번호 key is bound as a parameter, while 일련번호 and 전표번호 are joined into the
             ' SQL text as numbers.
-            aozh = New OleDbDataAdapter("select 매출번호,pjno as 거래처,dnga as 단가,smoney as 상월,cmoney as 공단," &
+            da전표 = New OleDbDataAdapter("select 매출번호,pjno as 거래처,dnga as 단가,smoney as 상월,cmoney as 공단," &
             "qty as 수량,st as 수불구분,mjno as 매출구분,isnull(pnjno,'') as 메인거래처,DCSU as DC수,CHULGODANGA as 출고단가,MoREAD as 분류,t_cost as 건별거래처," &
             "Kucode as 관리코드,sno as 일련번호,sgname as 내역 from tbl매출" & util.drLEFT(mCode, 2) & " where 매출번호= ? and 일련번호=" & mSEQ & " and 전표번호=" & 전표번호, ParamConn)
-            aozh.SelectCommand.Parameters.AddWithValue("@매출번호", mCode)
-            aozo = New DataTable
-            aozh.Fill(aozo)
+            da전표.SelectCommand.Parameters.AddWithValue("@매출번호", mCode)
+            dt전표 = New DataTable
+            da전표.Fill(dt전표)
 
             ' One new number is drawn per customer, so all lines copied for that customer share
             ' mSEQ1.
             mSEQ1 = H.F신규번호(ParamConn, EJUNDATE, "", "", True)
 
-            For i = 0 To aozo.Rows.Count - 1
-                With aozo.Rows(i)
-                    aozj.Parameters("@SEQ1").Value = .Item("매출구분")
-                    aozj.Parameters("@SEQ2").Value = mSEQ1
-                    aozj.Parameters("@JUNDATE").Value = EJUNDATE
-                    aozj.Parameters("@PNTCUSTCODE").Value = .Item("거래처")
-                    aozj.Parameters("@CUSTDANGA").Value = .Item("단가")
+            For i = 0 To dt전표.Rows.Count - 1
+                With dt전표.Rows(i)
+                    cmd전표.Parameters("@SEQ1").Value = .Item("매출구분")
+                    cmd전표.Parameters("@SEQ2").Value = mSEQ1
+                    cmd전표.Parameters("@JUNDATE").Value = EJUNDATE
+                    cmd전표.Parameters("@PNTCUSTCODE").Value = .Item("거래처")
+                    cmd전표.Parameters("@CUSTDANGA").Value = .Item("단가")
                     ' The customer column takes the picked customer code, and the remaining
                     ' columns come from the source line.
-                    aozj.Parameters("@CUSTCODE").Value = F.MARR(R)
-                    aozj.Parameters("@ITEMNAME").Value = .Item("내역")
-                    aozj.Parameters("@QTY").Value = .Item("수량")
-                    aozj.Parameters("@DANGA").Value = .Item("단가")
-                    aozj.Parameters("@SANGWOL").Value = .Item("상월")
-                    aozj.Parameters("@GONGDAN").Value = .Item("공단")
-                    aozj.Parameters("@IOJPFLAG").Value = .Item("수불구분")
-                    aozj.Parameters("@DCSU").Value = .Item("DC수")
-                    aozj.Parameters("@CHULGODANGA").Value = .Item("출고단가")
+                    cmd전표.Parameters("@CUSTCODE").Value = F.MARR(R)
+                    cmd전표.Parameters("@ITEMNAME").Value = .Item("내역")
+                    cmd전표.Parameters("@QTY").Value = .Item("수량")
+                    cmd전표.Parameters("@DANGA").Value = .Item("단가")
+                    cmd전표.Parameters("@SANGWOL").Value = .Item("상월")
+                    cmd전표.Parameters("@GONGDAN").Value = .Item("공단")
+                    cmd전표.Parameters("@IOJPFLAG").Value = .Item("수불구분")
+                    cmd전표.Parameters("@DCSU").Value = .Item("DC수")
+                    cmd전표.Parameters("@CHULGODANGA").Value = .Item("출고단가")
 
                     ' The source 일련번호 is decoded, given the current timestamp, and re-encoded into
                     ' Sno, so each copy carries a fresh stamp.
                     O.Decoding(CStr(.Item("일련번호")))
                     O.TimeStamp = util.TimeStamp()
-                    aozj.Parameters("@SNO").Value = O.Encoding()
+                    cmd전표.Parameters("@SNO").Value = O.Encoding()
 
-                    aozj.Parameters("@JEPUMBIGO").Value = .Item("관리코드")
+                    cmd전표.Parameters("@JEPUMBIGO").Value = .Item("관리코드")
 
                 End With
 
-                With aozj
+                With cmd전표
                     ' REPL adds 15 "?," markers and one final "?" follows them, one marker for
                     ' each of the 16 listed columns.
                     .CommandText = "insert into tbl매출" & util.drLEFT(EJUNDATE, 2) & "(SEQ1,SEQ2,JUNDATE,PNTCUSTCODE,CUSTCODE,CUSTDANGA,ITEMNAME,QTY,DANGA,SANGWOL,GONGDAN,IOJPFLAG,DCSU,CHULGODANGA,JEPUMBIGO,Sno) values(" &
                       util.REPL("?,", 15) & "?)"
                 End With
-                aozj.ExecuteNonQuery()
+                cmd전표.ExecuteNonQuery()
 
             Next
 

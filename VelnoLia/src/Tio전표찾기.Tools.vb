@@ -6,7 +6,7 @@ Imports system.Data.OleDb
 Partial Public Class Tio전표찾기
     Inherits System.Windows.Forms.Form
 
-    Dim aozy As String
+    Dim s원격연결 As String
 
     Private Sub F계정일괄변경(ByVal a As Object, ByVal b As EventArgs) Handles ctm계정일괄변경.Click, ctm계정일괄변경2.Click
         Dim mCmd As String = CStr(a.Text)
@@ -21,8 +21,8 @@ Partial Public Class Tio전표찾기
         Dim r As Int32
         For r = 0 To fps.RowCount - 1
             If fps.Cells(r, 0).Value = True AndAlso fps.Rows(r).Visible Then
-                mJunNo = util.drVAL(fps.Cells(r, apah.pos(fc_전표번호, True, True)).Text, True)
-                mJunTitle = fps.Cells(r, apah.pos(fc_전표명, True, True)).Text
+                mJunNo = util.drVAL(fps.Cells(r, fp그리드유틸.pos(fc_전표번호, True, True)).Text, True)
+                mJunTitle = fps.Cells(r, fp그리드유틸.pos(fc_전표명, True, True)).Text
                 mJung.Add(mJunNo)
             End If
         Next
@@ -54,14 +54,14 @@ Partial Public Class Tio전표찾기
         Dim mReader As OleDbDataReader
         For s = 0 To fps.RowCount - 1
             If fps.Cells(s, 0).Value = True AndAlso fps.Rows(s).Visible Then
-                If fps.Cells(s, apah.pos(FC_마감, True, True)).Value = True Then
+                If fps.Cells(s, fp그리드유틸.pos(FC_마감, True, True)).Value = True Then
                     MsgBox(fc_마간된전표는작업할수없습니다)
                     Exit Sub
                 End If
-                ds = util.SUBS(fps.Cells(s, apah.pos(fc_소스, True, True)).Text, 3, 10000000)
-                Bun = util.drVAL(fps.Cells(s, apah.pos(fc_번호, True, True)).Text, True)
-                Jno = util.drVAL(fps.Cells(s, apah.pos(fc_전표번호2, True, True)).Text, True)
-                미수대분류 = util.drVAL(fps.Cells(s, apah.pos(fc_미수대분류, True, True)).Text, True)
+                ds = util.SUBS(fps.Cells(s, fp그리드유틸.pos(fc_소스, True, True)).Text, 3, 10000000)
+                Bun = util.drVAL(fps.Cells(s, fp그리드유틸.pos(fc_번호, True, True)).Text, True)
+                Jno = util.drVAL(fps.Cells(s, fp그리드유틸.pos(fc_전표번호2, True, True)).Text, True)
+                미수대분류 = util.drVAL(fps.Cells(s, fp그리드유틸.pos(fc_미수대분류, True, True)).Text, True)
                 mCmd2 = ParamConn.CreateCommand
                 mCmd2.CommandText = "select 순표번호 from " & ds & fc_where순표번호 & Bun
                 mReader = mCmd2.ExecuteReader
@@ -137,8 +137,8 @@ Partial Public Class Tio전표찾기
         If fps.RowCount = 0 Then Exit Sub
         For i = 0 To fps.RowCount - 1
             If fps.Cells(i, 0).Value = True AndAlso fps.Rows(i).Visible Then
-                mDongan = util.SUBS(fps.Cells(i, apah.pos(fc_소스, True, True)).Text, 3, 10000000)
-                mBun = util.drVAL(fps.Cells(i, apah.pos(fc_번호, True, True)).Text, True)
+                mDongan = util.SUBS(fps.Cells(i, fp그리드유틸.pos(fc_소스, True, True)).Text, 3, 10000000)
+                mBun = util.drVAL(fps.Cells(i, fp그리드유틸.pos(fc_번호, True, True)).Text, True)
                 Sqlcondi외부 = Sqlcondi외부 & fc_and_소스 & mDongan & fC_번 & mBun & fc_조건연결
             End If
         Next
@@ -168,7 +168,7 @@ Partial Public Class Tio전표찾기
         Dim ii, bun As Integer
         Dim suREM As Integer
         For ii = 0 To fps.RowCount - 1        ' 전표 선택여부를 먼저 확인
-            If fps.Cells(ii, 0).Value = True AndAlso fps.Rows(ii).Visible AndAlso fps.Cells(ii, apah.pos(fc_원격전표전송, True, True)).Value = False Then
+            If fps.Cells(ii, 0).Value = True AndAlso fps.Rows(ii).Visible AndAlso fps.Cells(ii, fp그리드유틸.pos(fc_원격전표전송, True, True)).Value = False Then
                 suREM += 1
             End If
         Next
@@ -177,25 +177,25 @@ Partial Public Class Tio전표찾기
                 suREM.ToString + fc_작업을지속하시겠습니까_답변_아니오이면중단합니다, MsgBoxStyle.YesNo, fc_원격전표지속확인) = MsgBoxResult.No Then Exit Sub
         Dim m As MenuItem = a
         If m.Text = fc_원격전표전송2 Then
-            aozy = util.cfgRead(fc_Aozy, "", "")
+            s원격연결 = util.cfgRead(fc_Aozy, "", "")
         Else
-            aozy = util.cfgRead(fc_Aozy_web_2, "", "")
+            s원격연결 = util.cfgRead(fc_Aozy_web_2, "", "")
         End If
         Dim cnAozy As OleDbConnection = New OleDbConnection(config.ConnStr)
 
-        If aozy = "" Then MsgBox(fc_전송SERVER가없습니다_환경설정후다시작업, MsgBoxStyle.OkOnly) : Exit Sub
+        If s원격연결 = "" Then MsgBox(fc_전송SERVER가없습니다_환경설정후다시작업, MsgBoxStyle.OkOnly) : Exit Sub
         Dim cnRemot As OleDbConnection
         Try
 
-            aozy = util.STRT(aozy, "Provider=", ";")
-            aozy = FEncry.F암호풀기(aozy)
-            cnRemot = New OleDbConnection(aozy)
+            s원격연결 = util.STRT(s원격연결, "Provider=", ";")
+            s원격연결 = FEncry.F암호풀기(s원격연결)
+            cnRemot = New OleDbConnection(s원격연결)
 
 
             cnRemot.Open()
             cnAozy.Open()
         Catch EX As Exception
-            MsgBox(fc_서버연결이실패했습니다_작업취소 & vbCr & aozy & vbCr & EX.Message, MsgBoxStyle.OkOnly)
+            MsgBox(fc_서버연결이실패했습니다_작업취소 & vbCr & s원격연결 & vbCr & EX.Message, MsgBoxStyle.OkOnly)
             Exit Sub
         End Try
 
@@ -203,11 +203,11 @@ Partial Public Class Tio전표찾기
         bun = 0
         Dim mjno As Integer
         For ii = 0 To fps.RowCount - 1
-            If fps.Cells(ii, 0).Value = True AndAlso fps.Rows(ii).Visible AndAlso fps.Cells(ii, apah.pos(fc_원격전표전송, True, True)).Value = False Then
-                jukyo = util.SUBS(fps.Cells(ii, apah.pos(fc_소스, True, True)).Text, 3, 10000000)
-                mJunNo = util.drVAL(fps.Cells(ii, apah.pos(fc_전표번호, True, True)).Text, True)
-                mjno = util.drVAL(fps.Cells(ii, apah.pos(fc_순번, True, True)).Text, True)
-                slipno = util.drVAL(fps.Cells(ii, apah.pos(fc_마스터번호, True, True)).Text, True)
+            If fps.Cells(ii, 0).Value = True AndAlso fps.Rows(ii).Visible AndAlso fps.Cells(ii, fp그리드유틸.pos(fc_원격전표전송, True, True)).Value = False Then
+                jukyo = util.SUBS(fps.Cells(ii, fp그리드유틸.pos(fc_소스, True, True)).Text, 3, 10000000)
+                mJunNo = util.drVAL(fps.Cells(ii, fp그리드유틸.pos(fc_전표번호, True, True)).Text, True)
+                mjno = util.drVAL(fps.Cells(ii, fp그리드유틸.pos(fc_순번, True, True)).Text, True)
+                slipno = util.drVAL(fps.Cells(ii, fp그리드유틸.pos(fc_마스터번호, True, True)).Text, True)
                 If Not FF원격전표전송(jukyo, mJunNo, mjno, slipno, cnAozy, cnRemot, bun) Then
                     Me.Cursor = Cursors.Arrow
                     Exit Sub

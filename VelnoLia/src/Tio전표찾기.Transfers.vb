@@ -35,7 +35,7 @@ Partial Public Class Tio전표찾기
         ' grid are ignored even when ticked.
         For X As Integer = 0 To fps.RowCount - 1
             If fps.Cells(X, 0).Value = True AndAlso fps.Rows(X).Visible Then
-                mJunNo = drVAL(fps.Cells(X, apah.pos("전표번호", True, True)).Text, True)
+                mJunNo = drVAL(fps.Cells(X, fp그리드유틸.pos("전표번호", True, True)).Text, True)
                 vJunNoLst.Add(mJunNo)
             End If
         Next X
@@ -61,27 +61,27 @@ Partial Public Class Tio전표찾기
                 ' A row linked to stock movements ends the whole run rather than skipping that
                 ' row. Rows processed before it in this loop have already been updated and stay
                 ' changed.
-                If fps.Cells(cur, apah.pos("수불연결", True, True)).Value = True Then
+                If fps.Cells(cur, fp그리드유틸.pos("수불연결", True, True)).Value = True Then
                     MsgBox("수불자료가 연결되어 있어 삭제 불가능합니다.", MsgBoxStyle.OkOnly) : Exit Sub
                 End If
                 ' The shortened date string keys JUNDATE, selects the MISU table and, through
                 ' YEAR4, the VATSHEET period, so all three must agree.
-                aIpgum = SUBS(fps.Cells(cur, apah.pos("일자", True, True)).Text, 3, 10000000)
-                aJunNo = drVAL(fps.Cells(cur, apah.pos("전표번호", True, True)).Text, True)
-                mITcod = drVAL(fps.Cells(cur, apah.pos("관리번호", True, True)).Text, True)
-                aDrCrName = fps.Cells(cur, apah.pos(config.SaName("거래처"), True, True)).Text
+                aIpgum = SUBS(fps.Cells(cur, fp그리드유틸.pos("일자", True, True)).Text, 3, 10000000)
+                aJunNo = drVAL(fps.Cells(cur, fp그리드유틸.pos("전표번호", True, True)).Text, True)
+                mITcod = drVAL(fps.Cells(cur, fp그리드유틸.pos("관리번호", True, True)).Text, True)
+                aDrCrName = fps.Cells(cur, fp그리드유틸.pos(config.SaName("거래처"), True, True)).Text
                 e = ParamConn.CreateCommand
                 '================================================================================================
                 e.CommandText = "SELECT JUNTITLE.JUNNO  FROM JUNTITLE WHERE JUNDATE=? and JUNNO=?"
                 e.Parameters.Clear()
                 e.Parameters.AddWithValue("?", aIpgum)
                 e.Parameters.AddWithValue("?", aJunNo)
-                aozn = e.ExecuteReader
-                If aozn.Read = True Then
-                    MsgBox(aIpgum & "일자, [" & aJunNo & "]번 전표, '" & aozn("관리번호") & "', " & vbCr & "" & NullToStr(aozn("금액")) & "원" & vbCr & "전표 자료가 이미 존재합니다.  실행이 취소 되었습니다" & vbCr & "사용자프로그램 문제(고객센터 연락하시오)", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "전표중복")
-                    aozn.Close() : Exit Sub
+                rd전표 = e.ExecuteReader
+                If rd전표.Read = True Then
+                    MsgBox(aIpgum & "일자, [" & aJunNo & "]번 전표, '" & rd전표("관리번호") & "', " & vbCr & "" & NullToStr(rd전표("금액")) & "원" & vbCr & "전표 자료가 이미 존재합니다.  실행이 취소 되었습니다" & vbCr & "사용자프로그램 문제(고객센터 연락하시오)", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "전표중복")
+                    rd전표.Close() : Exit Sub
                 End If
-                aozn.Close()
+                rd전표.Close()
 
                 ' Matching on date, voucher number and item code limits the change to this one
                 ' item line; other items of the same voucher keep their MODEGB.
@@ -122,7 +122,7 @@ Partial Public Class Tio전표찾기
         If fps.RowCount = 0 Then Exit Sub
         For X As Integer = 0 To fps.RowCount - 1
             If fps.Cells(X, 0).Value = True AndAlso fps.Rows(X).Visible Then
-                mJunNo = drVAL(fps.Cells(X, apah.pos("전표번호", True, True)).Text, True)
+                mJunNo = drVAL(fps.Cells(X, fp그리드유틸.pos("전표번호", True, True)).Text, True)
                 vJunNoLst.Add(mJunNo)
             End If
         Next X
@@ -141,13 +141,13 @@ Partial Public Class Tio전표찾기
         Dim e As OleDbCommand
         For cur = 0 To fps.RowCount - 1
             If fps.Cells(cur, 0).Value = True AndAlso fps.Rows(cur).Visible Then
-                If fps.Cells(cur, apah.pos("수불연결", True, True)).Value = True Then
+                If fps.Cells(cur, fp그리드유틸.pos("수불연결", True, True)).Value = True Then
                     MsgBox("수불자료가 연결되어 있어 이동이 불가능 합니다.", MsgBoxStyle.OkOnly) : Exit Sub
                 End If
-                aIpgum = SUBS(fps.Cells(cur, apah.pos("일자", True, True)).Text, 3, 10000000)
-                aJunNo = drVAL(fps.Cells(cur, apah.pos("전표번호", True, True)).Text, True)
-                mITcod = drVAL(fps.Cells(cur, apah.pos("관리번호", True, True)).Text, True)
-                aDrCrName = fps.Cells(cur, apah.pos(config.SaName("거래처"), True, True)).Text
+                aIpgum = SUBS(fps.Cells(cur, fp그리드유틸.pos("일자", True, True)).Text, 3, 10000000)
+                aJunNo = drVAL(fps.Cells(cur, fp그리드유틸.pos("전표번호", True, True)).Text, True)
+                mITcod = drVAL(fps.Cells(cur, fp그리드유틸.pos("관리번호", True, True)).Text, True)
+                aDrCrName = fps.Cells(cur, fp그리드유틸.pos(config.SaName("거래처"), True, True)).Text
                 e = ParamConn.CreateCommand
                 '================================================================================================
                 e.CommandText = "UPDATE " & MISU테이블(aIpgum) & " SET ITEMCOD=0 WHERE JUNDATE=? AND JUNNO=? AND ITEMCOD=?"
