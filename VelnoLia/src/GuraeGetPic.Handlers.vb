@@ -17,12 +17,12 @@ Partial Public Class GuraeGetPic
     ''' Holds the form's IME mode from before the e-mail box took focus, so LostFocus can put it
     ''' back.
     ''' </summary>
-    Dim tqq As ImeMode
+    Dim ime이전모드 As ImeMode
     ''' <summary>
-    ''' tqr and tqs receive values read back from the extra-settings dialog after it closes. When
+    ''' n지점선택 and n사원고정 receive values read back from the extra-settings dialog after it closes. When
     ''' tqt is 1, the group list is restricted to numbers 1 through 9.
     ''' </summary>
-    Dim tqr, tqs, tqt As Integer
+    Dim n지점선택, n사원고정, tqt As Integer
 
     ''' <summary>
     ''' Builds two parallel lists, group names and their numbers, walking config.GURARR in the order
@@ -78,22 +78,22 @@ Partial Public Class GuraeGetPic
 
 
     Private Sub bt구분찾기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt구분찾기.Click
-        ' The current tql preselects the previous choice in the dialog.
-        Dim sint As Integer = 구분선택(tql)
-        ' A returned number of 10 is refused with a message, and tql and the text box keep their
+        ' The current n거래처구분 preselects the previous choice in the dialog.
+        Dim sint As Integer = 구분선택(n거래처구분)
+        ' A returned number of 10 is refused with a message, and n거래처구분 and the text box keep their
         ' earlier values.
         If sint = 10 Then
             MsgBox(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683214), MsgBoxStyle.Information, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683256))
         Else
-            tql = sint
+            n거래처구분 = sint
             Me.tb구분.Text = config.GURARR(sint)
         End If
     End Sub
 
     Private Sub bt연간거래_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt연간거래.Click
-        ' When tqj is above zero, the dialog is never opened; a notice is shown through util.SIGN
+        ' When n멀티커넥션 is above zero, the dialog is never opened; a notice is shown through util.SIGN
         ' instead.
-        If tqj > 0 Then
+        If n멀티커넥션 > 0 Then
             util.SIGN(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683276), 2, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683328), True, False, True)
             Exit Sub
         End If
@@ -101,10 +101,10 @@ Partial Public Class GuraeGetPic
         ' The wait cursor stays on until the modal dialog returns, then goes back to the arrow.
         Me.Cursor = Cursors.WaitCursor
         Dim outCLS As New GuraeGet3
-        outCLS.c코드 = tqi
-        outCLS.c멀티커넥션 = tqj
+        outCLS.c코드 = n거래처코드
+        outCLS.c멀티커넥션 = n멀티커넥션
         outCLS.c이름 = Me.tb상호.Text
-        outCLS.pWORK = tqh
+        outCLS.pWORK = s작업
         outCLS.WORK = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683340)
         outCLS.ShowDialog()
         outCLS.Dispose()
@@ -113,24 +113,24 @@ Partial Public Class GuraeGetPic
 
     Private Sub bt기타_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt기타.Click
         Dim outCLS As New GuraeGet2
-        outCLS.c코드 = tqi
+        outCLS.c코드 = n거래처코드
         outCLS.c이름 = Me.tb상호.Text
         outCLS.pWORK = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683354)
-        outCLS.dt레코드 = tqe
+        outCLS.dt레코드 = dt거래처사본
         outCLS.ShowDialog()
         ' Both values are read from the dialog's controls after ShowDialog returns, while the
         ' object still exists.
-        tqr = outCLS.cb지점.SelectedIndex '200503
+        n지점선택 = outCLS.cb지점.SelectedIndex '200503
         ' util.SUBS cuts the employee combo text starting at position 51, with a length large
         ' enough to reach the end. The remainder is turned into a number by util.drVAL.
-        tqs = CInt(util.drVAL(util.SUBS(outCLS.cb사원고정.Text, 51, 10000000), True))
+        n사원고정 = CInt(util.drVAL(util.SUBS(outCLS.cb사원고정.Text, 51, 10000000), True))
         outCLS.Dispose()
     End Sub
 
     Private Sub tb이메일_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb이메일.GotFocus
         ' The form-level mode is saved before switching, so typing an address happens in Latin
         ' input and the previous mode can be restored on leave.
-        tqq = Me.ImeMode
+        ime이전모드 = Me.ImeMode
         Me.tb이메일.ImeMode = ImeMode.Alpha
         Me.ImeMode = ImeMode.Alpha
     End Sub
@@ -138,13 +138,13 @@ Partial Public Class GuraeGetPic
     Private Sub tb이메일_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb이메일.LostFocus
         ' The mode is restored first, then the address is checked, so the user's IME setting comes
         ' back even if validation refocuses the box.
-        Me.ImeMode = tqq
+        Me.ImeMode = ime이전모드
         이메일체크()
     End Sub
 
     Function 이메일체크() As Boolean
-        ' For one particular tqh value, any e-mail text is accepted unchecked.
-        If tqh = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683364) Then Return True
+        ' For one particular s작업 value, any e-mail text is accepted unchecked.
+        If s작업 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683364) Then Return True
         ' util.STRT replaces one fixed substring with nothing before the check, and the cleaned
         ' text is written back to the box.
         Me.tb이메일.Text = util.STRT(Me.tb이메일.Text, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683372), "")
@@ -360,12 +360,12 @@ Partial Public Class GuraeGetPic
     End Sub
 
     Private Sub ctm관리카드_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm관리카드.Click
-        ' The three card dialogs below follow one pattern. Each gets tqh and tqe; only an OK
+        ' The three card dialogs below follow one pattern. Each gets s작업 and dt거래처사본; only an OK
         ' result runs bt저장_Click, with the menu item as sender. The cursor is restored afterwards.
         Me.Cursor = Cursors.WaitCursor
         Dim outCLS As New ValraTraCredit
-        outCLS.pWORK = tqh
-        outCLS.dt거래처 = tqe
+        outCLS.pWORK = s작업
+        outCLS.dt거래처 = dt거래처사본
 
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
             bt저장_Click(sender, e)
@@ -377,8 +377,8 @@ Partial Public Class GuraeGetPic
     Private Sub ctm담당리스트_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm담당리스트.Click
         Me.Cursor = Cursors.WaitCursor
         Dim outCLS As New ValraTraDAM
-        outCLS.pWORK = tqh
-        outCLS.dt거래처 = tqe
+        outCLS.pWORK = s작업
+        outCLS.dt거래처 = dt거래처사본
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
             bt저장_Click(sender, e)
         End If
@@ -389,8 +389,8 @@ Partial Public Class GuraeGetPic
     Private Sub ctm채권회수계획서_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm채권회수계획서.Click
         Me.Cursor = Cursors.WaitCursor
         Dim outCLS As New ValraTraMoneyPlan
-        outCLS.pWORK = tqh
-        outCLS.dt거래처 = tqe
+        outCLS.pWORK = s작업
+        outCLS.dt거래처 = dt거래처사본
         If outCLS.ShowDialog = Windows.Forms.DialogResult.OK Then
             bt저장_Click(sender, e)
         End If
@@ -403,8 +403,8 @@ Partial Public Class GuraeGetPic
         ' nothing.
         If util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683890), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(1683910), "") <> 1 Then Exit Sub
         Dim outCLS As New ValraTraPopUp
-        outCLS.pWORK = tqh
-        outCLS.dt거래처 = tqe
+        outCLS.pWORK = s작업
+        outCLS.dt거래처 = dt거래처사본
         outCLS.ShowDialog()
         outCLS.Dispose()
     End Sub
@@ -488,9 +488,9 @@ Partial Public Class GuraeGetPic
     End Sub
 
     Private Sub 설정콤보_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb단가처리법.SelectedIndexChanged, cb단가등급.SelectedIndexChanged, cb디엠.SelectedIndexChanged, cb디엠발송지.SelectedIndexChanged, cb부가세입력.SelectedIndexChanged, cb발수주처리.SelectedIndexChanged
-        ' Changes made while tqa is False do not mark tpz.
-        If tqa = False Then Exit Sub
-        tpz = True
+        ' Changes made while is로드완료 is False do not mark is수정됨.
+        If is로드완료 = False Then Exit Sub
+        is수정됨 = True
     End Sub
 
 #End Region

@@ -118,7 +118,7 @@ Partial Public Class GuraeGetPic
 
     ''' <summary>
     ''' Shows the host's copy of this customer's registration beside the local text boxes. Nothing
-    ''' happens without host access. For staff it reveals gb직원, queries the host with tqi, and fills
+    ''' happens without host access. For staff it reveals gb직원, queries the host with n거래처코드, and fills
     ''' each vip button from the first returned row. When no row comes back, the group is still
     ''' shown but the height and the buttons are left unchanged.
     ''' </summary>
@@ -129,9 +129,9 @@ Partial Public Class GuraeGetPic
         If config.xJIGWON = "" Or config.xJIGWON = "" Then
             gb직원.Visible = True
             Dim hostTable As DataTable
-            ' The value of tqi is appended to the query text, so tqi must be set before this
+            ' The value of n거래처코드 is appended to the query text, so n거래처코드 must be set before this
             ' method runs.
-            Dim sql As String = "" & CStr(tqi)
+            Dim sql As String = "" & CStr(n거래처코드)
             hostTable = UtilWebService.QryHome(sql, True)
             If hostTable.Rows.Count > 0 Then
                 ' The form is enlarged only when a host row exists, so the shown group has room

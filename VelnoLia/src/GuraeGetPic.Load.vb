@@ -1,29 +1,29 @@
 Partial Public Class GuraeGetPic
     Inherits System.Windows.Forms.Form
 
-    Private tpz As Boolean
-    Private tqa As Boolean
-    Private tqb As System.Data.OleDb.OleDbCommand
-    Private tqh As String
-    Private tqi As Integer
-    Private tqj As Integer
-    Private tqo As String
+    Private is수정됨 As Boolean
+    Private is로드완료 As Boolean
+    Private cmd거래처생성 As System.Data.OleDb.OleDbCommand
+    Private s작업 As String
+    Private n거래처코드 As Integer
+    Private n멀티커넥션 As Integer
+    Private s환경값 As String
     Private tqp As String
 
     Public Function DbAppend(ByVal p거래처명 As String, Optional ByVal p전화 As String = "", Optional ByVal p관리코드 As String = "", Optional ByVal p우편번호 As String = "", Optional ByVal p주소 As String = "", Optional ByVal p휴대폰 As String = "", Optional ByVal p이메일 As String = "", Optional ByVal whichTab As Integer = 0) As Integer
         Dim xIDX_R As Integer = CInt(util.cfg숫자("", "", ""))
-        tqo = util.cfgRead(tqp, "", "")
-        If tqo = "" Then tqo = ""
-        Dim xTableON거래처명 As Integer = CInt(util.drVAL(util.SUBS(tqo, 1, 1), True))
-        Dim xTableON직원 As Integer = CInt(util.drVAL(util.SUBS(tqo, 2, 1), True))
+        s환경값 = util.cfgRead(tqp, "", "")
+        If s환경값 = "" Then s환경값 = ""
+        Dim xTableON거래처명 As Integer = CInt(util.drVAL(util.SUBS(s환경값, 1, 1), True))
+        Dim xTableON직원 As Integer = CInt(util.drVAL(util.SUBS(s환경값, 2, 1), True))
         Dim xTableON특이사항 As Integer = xIDX_R
-        Dim xTableON거래처구분 As Integer = CInt(util.drVAL(util.SUBS(tqo, 4, 1), True))
-        Dim xTableON지번 As Integer = CInt(util.drVAL(util.SUBS(tqo, 5, 2), True))
+        Dim xTableON거래처구분 As Integer = CInt(util.drVAL(util.SUBS(s환경값, 4, 1), True))
+        Dim xTableON지번 As Integer = CInt(util.drVAL(util.SUBS(s환경값, 5, 2), True))
 
-        Dim xAUTO_DMA2H As Integer = CInt(util.drVAL(util.SUBS(tqo, 7, 1), True))
-        Dim xDMA2H_CUST_TYPE As Integer = CInt(util.drVAL(util.SUBS(tqo, 8, 3), True))
-        Dim xDMA2H_G단가구분 As Integer = CInt(util.drVAL(util.SUBS(tqo, 11, 6), True))
-        Dim xPAY_T As Integer = CInt(util.drVAL(util.SUBS(tqo, 17, 4), True))
+        Dim xAUTO_DMA2H As Integer = CInt(util.drVAL(util.SUBS(s환경값, 7, 1), True))
+        Dim xDMA2H_CUST_TYPE As Integer = CInt(util.drVAL(util.SUBS(s환경값, 8, 3), True))
+        Dim xDMA2H_G단가구분 As Integer = CInt(util.drVAL(util.SUBS(s환경값, 11, 6), True))
+        Dim xPAY_T As Integer = CInt(util.drVAL(util.SUBS(s환경값, 17, 4), True))
 
         If (xPAY_T >= 10 OrElse xAUTO_DMA2H = 0) Then
             xTableON거래처명 = 0
@@ -52,35 +52,35 @@ Partial Public Class GuraeGetPic
         End If
         Dim v_conn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         v_conn.Open()
-        tqb = v_conn.CreateCommand()
+        cmd거래처생성 = v_conn.CreateCommand()
 
         Dim tran As System.Data.OleDb.OleDbTransaction
         ' Start a local transaction
         tran = v_conn.BeginTransaction()
         ' Assign transaction object for a pending local transaction
-        tqb.Transaction = tran
+        cmd거래처생성.Transaction = tran
 
         Dim xIdx_NO As Integer
         Try
             If util.drAT("", p거래처명, False) > 0 Then
                 MsgBox("", MsgBoxStyle.Critical) : p거래처명 = util.STRT(p거래처명, "", "")
             End If
-            tqb.CommandText = "" & "?" & "" & "?" _
+            cmd거래처생성.CommandText = "" & "?" & "" & "?" _
                     & "" & xPAY_T & "" & xIDX_R _
                     & "" & xTableON거래처명 & "" & xTableON직원 & "" & xTableON거래처구분 & "" & xTableON지번 & "" & "?" _
                     & "" & "?" & "" & "?" & "" & "?" & "" & "?" _
                     & "" & xDMA2H_CUST_TYPE & "" & xDMA2H_G단가구분 & ""
-            tqb.Parameters.AddWithValue("?", If(p거래처명, ""))
-            tqb.Parameters.AddWithValue("?", If(p관리코드, ""))
-            tqb.Parameters.AddWithValue("?", If(p전화, ""))
-            tqb.Parameters.AddWithValue("?", If(p우편번호, ""))
-            tqb.Parameters.AddWithValue("?", If(p주소, ""))
-            tqb.Parameters.AddWithValue("?", If(p휴대폰, ""))
-            tqb.Parameters.AddWithValue("?", If(p이메일, ""))
-            tqb.ExecuteNonQuery()
-            tqb.Parameters.Clear()
-            tqb.CommandText = ""
-            xIdx_NO = CInt(tqb.ExecuteScalar())
+            cmd거래처생성.Parameters.AddWithValue("?", If(p거래처명, ""))
+            cmd거래처생성.Parameters.AddWithValue("?", If(p관리코드, ""))
+            cmd거래처생성.Parameters.AddWithValue("?", If(p전화, ""))
+            cmd거래처생성.Parameters.AddWithValue("?", If(p우편번호, ""))
+            cmd거래처생성.Parameters.AddWithValue("?", If(p주소, ""))
+            cmd거래처생성.Parameters.AddWithValue("?", If(p휴대폰, ""))
+            cmd거래처생성.Parameters.AddWithValue("?", If(p이메일, ""))
+            cmd거래처생성.ExecuteNonQuery()
+            cmd거래처생성.Parameters.Clear()
+            cmd거래처생성.CommandText = ""
+            xIdx_NO = CInt(cmd거래처생성.ExecuteScalar())
             tran.Commit()
         Catch ex As Exception
             Try
@@ -103,7 +103,7 @@ Partial Public Class GuraeGetPic
             e.Cancel = True
             Exit Sub
         End If
-        If (tpz = True AndAlso DialogResult <> System.Windows.Forms.DialogResult.OK) _
+        If (is수정됨 = True AndAlso DialogResult <> System.Windows.Forms.DialogResult.OK) _
                 AndAlso MsgBox("", MsgBoxStyle.YesNo, "") = MsgBoxResult.No Then
             e.Cancel = True
             Exit Sub
@@ -138,9 +138,9 @@ Partial Public Class GuraeGetPic
         bt관리카드.Visible = MainUt.F특수업종(11)
         tb황외상.Visible = util.BooIF(util.cfg숫자("", "", "") = 0, True, False)
         tb적외상.Visible = util.BooIF(util.cfg숫자("", "", "") = 0, True, False)
-        tqo = util.cfgRead(tqp, "", "")
-        If tqo = "" Then tqo = ""
-        ck선택사항기억.Checked = util.BooIF(util.SUBS(tqo, 7, 1) = "", True, False)
+        s환경값 = util.cfgRead(tqp, "", "")
+        If s환경값 = "" Then s환경값 = ""
+        ck선택사항기억.Checked = util.BooIF(util.SUBS(s환경값, 7, 1) = "", True, False)
 
         If util.cfg숫자("", "", "") = 1 Then
             rd도로명검색5.Checked = True
@@ -149,10 +149,10 @@ Partial Public Class GuraeGetPic
         Else
             rd지번검색.Checked = True
         End If
-        If tqj > 0 Then
-            Me.Text = "" & tqh & "" & tqi & "" & util.STRZERO(tqj, 2) & "" & config.al멀티커넥션(tqj)(2)
+        If n멀티커넥션 > 0 Then
+            Me.Text = "" & s작업 & "" & n거래처코드 & "" & util.STRZERO(n멀티커넥션, 2) & "" & config.al멀티커넥션(n멀티커넥션)(2)
         Else
-            Me.Text = "" & tqh & "" & tqi & ""
+            Me.Text = "" & s작업 & "" & n거래처코드 & ""
         End If
         초기화1()
         gb직원.Visible = False
@@ -167,11 +167,11 @@ Partial Public Class GuraeGetPic
 
             End If
         Next
-        tqa = True
+        is로드완료 = True
     End Sub
 
     Private Sub Event_textBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If tqa = False Then Exit Sub
-        tpz = True
+        If is로드완료 = False Then Exit Sub
+        is수정됨 = True
     End Sub
 End Class

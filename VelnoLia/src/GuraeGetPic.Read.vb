@@ -11,29 +11,29 @@ Partial Public Class GuraeGetPic
 #End Region
 
 	''' <summary>
-	''' Holds the 거래처 rows read by 초기화1; tqe and tqf are separate copies of it made right after the
+	''' Holds the 거래처 rows read by 초기화1; dt거래처사본 and dt거래처원본 are separate copies of it made right after the
 	''' load.
 	''' </summary>
 	Private tqc As OleDbCommandBuilder
-	Private tqd As DataTable
-	Private tqe As DataTable
-	Private tqf As DataTable
+	Private dt거래처정보 As DataTable
+	Private dt거래처사본 As DataTable
+	Private dt거래처원본 As DataTable
 	''' <summary>
-	''' Adapter built by 초기화1 for the select on 일련번호 = tqi.
+	''' Adapter built by 초기화1 for the select on 일련번호 = n거래처코드.
 	''' </summary>
-	Private tqg As OleDbDataAdapter
+	Private da거래처 As OleDbDataAdapter
 	''' <summary>
 	''' 구분 value of the loaded row, limited to the range 1 to config.x계정최대인덱스 before it is shown.
 	''' </summary>
-	Private tql As Integer
+	Private n거래처구분 As Integer
 	''' <summary>
 	''' Snapshot of 상호 as it was loaded, kept apart from later edits to the text box.
 	''' </summary>
-	Private tqm As String
+	Private s원상호 As String
 	''' <summary>
 	''' Snapshot of 사업자번호 as it was loaded.
 	''' </summary>
-	Private tqn As String
+	Private s원사업자번호 As String
 
 	''' <summary>
 	''' Reads one 거래처 row and copies every column into its control, then sets the 구분 text and the
@@ -42,24 +42,24 @@ Partial Public Class GuraeGetPic
 	Private Sub 초기화1()
 		Dim o As New OleDbConnection(config.ConnStr)
 		' The default connection made above is replaced when a multi-connection index is set.
-		If tqj > 0 Then
-			o = New OleDbConnection(CStr(config.al멀티커넥션(tqj)(1)))
+		If n멀티커넥션 > 0 Then
+			o = New OleDbConnection(CStr(config.al멀티커넥션(n멀티커넥션)(1)))
 		End If
-		tqg = New OleDbDataAdapter("select * from 거래처 where 일련번호=" & tqi, o)
-		tqd = New DataTable
+		da거래처 = New OleDbDataAdapter("select * from 거래처 where 일련번호=" & n거래처코드, o)
+		dt거래처정보 = New DataTable
 		' Fill opens and closes the connection itself, so no explicit Open is needed here.
-		tqg.Fill(tqd)
+		da거래처.Fill(dt거래처정보)
 		' A missing row ends the dialog with Cancel before any control is filled.
-		If tqd.Rows.Count = 0 Then
+		If dt거래처정보.Rows.Count = 0 Then
 			MsgBox("에러가 발생했습니다.", MsgBoxStyle.Critical) : DialogResult = Windows.Forms.DialogResult.Cancel : Me.Close() : Exit Sub
 		End If
 		' Copy gives independent tables, so the new DataTable made on the same line is replaced at
 		' once.
-		tqe = New DataTable : tqe = tqd.Copy()
-		tqf = New DataTable : tqf = tqd.Copy()
+		dt거래처사본 = New DataTable : dt거래처사본 = dt거래처정보.Copy()
+		dt거래처원본 = New DataTable : dt거래처원본 = dt거래처정보.Copy()
 
-		With tqd.Rows(0)
-			tb상호.Text = NullToStr(.Item("상호")) : tqm = tb상호.Text
+		With dt거래처정보.Rows(0)
+			tb상호.Text = NullToStr(.Item("상호")) : s원상호 = tb상호.Text
 
 			tb비고4.Text = NullToStr(.Item("비고4"))
 
@@ -79,7 +79,7 @@ Partial Public Class GuraeGetPic
 			tb업태.Text = NullToStr(.Item("업태"))
 			tb전화.Text = NullToStr(.Item("전화"))
 			tb전화2.Text = NullToStr(.Item("전화2"))
-			tb사업자번호.Text = NullToStr(.Item("사업자번호")) : tqn = tb사업자번호.Text
+			tb사업자번호.Text = NullToStr(.Item("사업자번호")) : s원사업자번호 = tb사업자번호.Text
 			tb종번.Text = NullToStr(.Item("종번"))
 			tb주민번호.Text = NullToStr(.Item("주민번호"))
 			tb대표.Text = NullToStr(.Item("대표"))
@@ -95,7 +95,7 @@ Partial Public Class GuraeGetPic
 			cb부가세입력.SelectedIndex = NullToNum(.Item("부가세"))
 			cb발수주처리.SelectedIndex = NullToNum(.Item("발수주처리"))
 
-			tql = NullToNum(.Item("구분"))
+			n거래처구분 = NullToNum(.Item("구분"))
 
 			' 단가등급 is stored from 1, so 3 selects index 2; 0 or a value above the item count
 			' selects index 5.
@@ -125,11 +125,11 @@ Partial Public Class GuraeGetPic
 
 		' Values outside 1 to config.x계정최대인덱스 become 1; for example, a stored 0 displays
 		' config.GURARR(1).
-		If tql >= 1 And tql <= config.x계정최대인덱스 Then
+		If n거래처구분 >= 1 And n거래처구분 <= config.x계정최대인덱스 Then
 		Else
-			tql = 1
+			n거래처구분 = 1
 		End If
-		tb구분.Text = config.GURARR(tql)
+		tb구분.Text = config.GURARR(n거래처구분)
 
         ' The picture is only pointed at the path in 위치 when that path is not empty.
         If Me.tb위치.Text.Length > 0 Then

@@ -24,10 +24,10 @@ Partial Public Class GuraeGetPic
         ' An empty name stops the save without a message; focus just moves to the name box.
         If tb상호.Text.Trim = "" Then tb상호.Focus() : Exit Sub
 
-        ' The duplicate check runs only when the name or the business number differs from tqm or
-        ' tqn. A False result from F중복거래처검사 aborts the save.
-        If tqm <> tb상호.Text Or tqn <> tb사업자번호.Text Then
-            If F중복거래처검사(tqi, tb상호.Text, tb사업자번호.Text) = False Then
+        ' The duplicate check runs only when the name or the business number differs from s원상호 or
+        ' s원사업자번호. A False result from F중복거래처검사 aborts the save.
+        If s원상호 <> tb상호.Text Or s원사업자번호 <> tb사업자번호.Text Then
+            If F중복거래처검사(n거래처코드, tb상호.Text, tb사업자번호.Text) = False Then
                 Exit Sub
             End If
         End If
@@ -37,15 +37,15 @@ Partial Public Class GuraeGetPic
         Dim sSQL As String
         oConn.Open()
 
-        sSQL = "SELECT * FROM CODE_GURAE WHERE CODE=" & tqi
-        tqg = New OleDbDataAdapter(sSQL, oConn)
+        sSQL = "SELECT * FROM CODE_GURAE WHERE CODE=" & n거래처코드
+        da거래처 = New OleDbDataAdapter(sSQL, oConn)
         ' The command builder derives the UPDATE command from this SELECT, which is what lets
-        ' tqg.Update at the save step write the edited row back. The builder needs the selected
+        ' da거래처.Update at the save step write the edited row back. The builder needs the selected
         ' table to expose a key column.
-        tqc = New OleDbCommandBuilder(tqg)
-        tqd = New DataTable
+        tqc = New OleDbCommandBuilder(da거래처)
+        dt거래처정보 = New DataTable
         Try
-            tqg.Fill(tqd)
+            da거래처.Fill(dt거래처정보)
         Catch
             oConn.Close()
             Throw
@@ -53,13 +53,13 @@ Partial Public Class GuraeGetPic
 
         ' With no matching row, only the message is shown. The connection is closed and the
         ' method returns without setting DialogResult, so the form stays open.
-        If tqd.Rows.Count = 0 Then
+        If dt거래처정보.Rows.Count = 0 Then
             oConn.Close()
             Me.Cursor = Cursors.Arrow
             MsgBox("해당 코드의 거래처 정보가 없습니다.", vbCritical)
             Exit Sub
         Else
-            Dim r As DataRow = tqd.Rows(0)
+            Dim r As DataRow = dt거래처정보.Rows(0)
 
             ' Every text field passes through util.drLEFT with its own per-column length limit.
             r.Item("CODE_NAME") = util.drLEFT(tb상호.Text, 70)
@@ -101,49 +101,49 @@ Partial Public Class GuraeGetPic
             r.Item("CODE_JP") = cb부가세입력.SelectedIndex
             r.Item("CODE_JG") = cb발수주처리.SelectedIndex
 
-            ' Columns not edited on this form are copied unchanged from the first row of tqe, so
-            ' tqe must hold at least one row.
-            r.Item("CODE_ARP") = tql
-            r.Item("CODE_ETC1") = tqe.Rows(0)("최근계약일")
-            r.Item("CODE_ETC2") = tqe.Rows(0)("존속시작일")
-            r.Item("CODE_ETC3") = tqe.Rows(0)("존속만료일")
-            r.Item("CODE_ETC4") = tqe.Rows(0)("임대만료")
-            r.Item("CODE_ETC5") = tqe.Rows(0)("대대료율")
-            r.Item("CODE_ETC6") = tqe.Rows(0)("대수수료율")
-            r.Item("CODE_ETC8") = util.NullToNum(tqe.Rows(0)("선수금"))
-            r.Item("CODE_ETC9") = tqe.Rows(0)("최근수금일")
-            r.Item("CODE_ETC10") = tqe.Rows(0)("최근갱신월")
-            r.Item("CODE_IO") = tqe.Rows(0)("기타")
-            r.Item("CODE_GUN") = tqe.Rows(0)("비고2")
-            r.Item("CODE_GUNM") = tqe.Rows(0)("비고3")
-            r.Item("CODE_GUNT") = tqe.Rows(0)("지급방법")
+            ' Columns not edited on this form are copied unchanged from the first row of dt거래처사본, so
+            ' dt거래처사본 must hold at least one row.
+            r.Item("CODE_ARP") = n거래처구분
+            r.Item("CODE_ETC1") = dt거래처사본.Rows(0)("최근계약일")
+            r.Item("CODE_ETC2") = dt거래처사본.Rows(0)("존속시작일")
+            r.Item("CODE_ETC3") = dt거래처사본.Rows(0)("존속만료일")
+            r.Item("CODE_ETC4") = dt거래처사본.Rows(0)("임대만료")
+            r.Item("CODE_ETC5") = dt거래처사본.Rows(0)("대대료율")
+            r.Item("CODE_ETC6") = dt거래처사본.Rows(0)("대수수료율")
+            r.Item("CODE_ETC8") = util.NullToNum(dt거래처사본.Rows(0)("선수금"))
+            r.Item("CODE_ETC9") = dt거래처사본.Rows(0)("최근수금일")
+            r.Item("CODE_ETC10") = dt거래처사본.Rows(0)("최근갱신월")
+            r.Item("CODE_IO") = dt거래처사본.Rows(0)("기타")
+            r.Item("CODE_GUN") = dt거래처사본.Rows(0)("비고2")
+            r.Item("CODE_GUNM") = dt거래처사본.Rows(0)("비고3")
+            r.Item("CODE_GUNT") = dt거래처사본.Rows(0)("지급방법")
 
-            r.Item("CODE_ETC11") = tqe.Rows(0)("대당비고")
-            r.Item("CODE_ETC12") = tqe.Rows(0)("최종접속일")
-            r.Item("CODE_ETC13") = util.NullToNum(tqe.Rows(0)("선수금1"))
-            r.Item("CODE_ETC14") = util.NullToNum(tqe.Rows(0)("대대금1"))
-            r.Item("CODE_ETC15") = util.NullToNum(tqe.Rows(0)("대당비고1"))
-            r.Item("CODE_ETC16") = tqe.Rows(0)("유지보수기본료")
-            r.Item("CODE_ETC17") = tqe.Rows(0)("유지보수만기일")
-            r.Item("CODE_ETC18") = tqe.Rows(0)("유지보수계약금")
+            r.Item("CODE_ETC11") = dt거래처사본.Rows(0)("대당비고")
+            r.Item("CODE_ETC12") = dt거래처사본.Rows(0)("최종접속일")
+            r.Item("CODE_ETC13") = util.NullToNum(dt거래처사본.Rows(0)("선수금1"))
+            r.Item("CODE_ETC14") = util.NullToNum(dt거래처사본.Rows(0)("대대금1"))
+            r.Item("CODE_ETC15") = util.NullToNum(dt거래처사본.Rows(0)("대당비고1"))
+            r.Item("CODE_ETC16") = dt거래처사본.Rows(0)("유지보수기본료")
+            r.Item("CODE_ETC17") = dt거래처사본.Rows(0)("유지보수만기일")
+            r.Item("CODE_ETC18") = dt거래처사본.Rows(0)("유지보수계약금")
 
-            r.Item("CODE_ETC19") = tqe.Rows(0)("유지보수수금일")
-            r.Item("CODE_ETC20") = tqe.Rows(0)("유지보수적용월")
-            r.Item("CODE_ETC21") = tqe.Rows(0)("소모품적용월")
+            r.Item("CODE_ETC19") = dt거래처사본.Rows(0)("유지보수수금일")
+            r.Item("CODE_ETC20") = dt거래처사본.Rows(0)("유지보수적용월")
+            r.Item("CODE_ETC21") = dt거래처사본.Rows(0)("소모품적용월")
 
             ' Copies 면1..면20 into CODE_Q1..CODE_Q20. For example, i = 3 maps 면3 to CODE_Q3.
             For i As Integer = 1 To 20
-                r.Item("CODE_Q" + i.ToString) = tqe.Rows(0)("면" + i.ToString)
+                r.Item("CODE_Q" + i.ToString) = dt거래처사본.Rows(0)("면" + i.ToString)
             Next
 
-            ' In "수정" mode, this replaces the CODE_ETC12 value copied from tqe above with the
+            ' In "수정" mode, this replaces the CODE_ETC12 value copied from dt거래처사본 above with the
             ' server clock, formatted as text.
-            If tqh = "수정" Then r.Item("CODE_ETC12") = Format(x서버시계, "yyyy년MM월dd일")
+            If s작업 = "수정" Then r.Item("CODE_ETC12") = Format(x서버시계, "yyyy년MM월dd일")
             ' The grade is stored one-based, so combo index 0 is saved as 1. The settings string
             ' below uses the same +1.
             r.Item("CODE_CODE") = cb단가등급.SelectedIndex + 1
             r.Item("CODE_GUBUN") = cb단가처리법.SelectedIndex
-            r.Item("CODE_ETC22") = tqe.Rows(0)("연결계정")
+            r.Item("CODE_ETC22") = dt거래처사본.Rows(0)("연결계정")
             ' Any exception from setting CODE_LOCK is swallowed, so the rest of the save proceeds
             ' without that column.
             Try
@@ -153,36 +153,36 @@ Partial Public Class GuraeGetPic
             r = Nothing
 
             Try
-                tqg.Update(tqd)
+                da거래처.Update(dt거래처정보)
                 Dim sWL1 As String = ""
-                ' After the update, the change log compares the first row of tqf with the saved
-                ' row column by column, by index. This only works if tqf has the same column order
-                ' as tqd.
-                For a As Integer = 0 To tqf.Columns.Count - 1
-                    Dim r1 As DataRow = tqf.Rows(0)
-                    Select Case tqf.Columns(a).DataType.ToString.ToUpper
+                ' After the update, the change log compares the first row of dt거래처원본 with the saved
+                ' row column by column, by index. This only works if dt거래처원본 has the same column order
+                ' as dt거래처정보.
+                For a As Integer = 0 To dt거래처원본.Columns.Count - 1
+                    Dim r1 As DataRow = dt거래처원본.Rows(0)
+                    Select Case dt거래처원본.Columns(a).DataType.ToString.ToUpper
                         ' Numeric columns are compared as numbers after util.NullToNum instead of
                         ' as text. As a result, a decimal shown as "5.00" in one row and "5" in
                         ' the other is not logged as a change.
                         Case "SYSTEM.DECIMAL".ToUpper, "SYSTEM.INT32".ToUpper, "SYSTEM.DOUBLE".ToUpper
                             Dim s As String = r1(a).ToString
-                            Dim s0 As String = tqd.Rows(0)(a).ToString
-                            If util.NullToNum(r1(a)) <> util.NullToNum(tqd.Rows(0)(a)) Then
+                            Dim s0 As String = dt거래처정보.Rows(0)(a).ToString
+                            If util.NullToNum(r1(a)) <> util.NullToNum(dt거래처정보.Rows(0)(a)) Then
                                 ' Each change appends "* [caption]-[old]-->[new" with no separator
                                 ' between entries. For example, a name changed from A to B adds "*
                                 ' [상호]-[A]-->[B".
-                                sWL1 = sWL1 & "* " & "[" & tqf.Columns(a).Caption & "]" & "-[" & r1(a).ToString & "]-->[" & tqd.Rows(0)(a).ToString
+                                sWL1 = sWL1 & "* " & "[" & dt거래처원본.Columns(a).Caption & "]" & "-[" & r1(a).ToString & "]-->[" & dt거래처정보.Rows(0)(a).ToString
                             End If
                         Case Else
-                            If r1(a).ToString <> tqd.Rows(0)(a).ToString Then
-                                sWL1 = sWL1 & "* " & "[" & tqf.Columns(a).Caption & "]" & "-[" & r1(a).ToString & "]-->[" & tqd.Rows(0)(a).ToString
+                            If r1(a).ToString <> dt거래처정보.Rows(0)(a).ToString Then
+                                sWL1 = sWL1 & "* " & "[" & dt거래처원본.Columns(a).Caption & "]" & "-[" & r1(a).ToString & "]-->[" & dt거래처정보.Rows(0)(a).ToString
                             End If
                     End Select
                     r1 = Nothing
                 Next
                 ' The log is written on the same open connection, before the Finally block closes
                 ' it.
-                F작업로그기록(oConn, tqi & "번 변경:" & tqm & "-" & tb상호.Text, "거래처" & tqh, False, "", 0, sWL1.Trim)
+                F작업로그기록(oConn, n거래처코드 & "번 변경:" & s원상호 & "-" & tb상호.Text, "거래처" & s작업, False, "", 0, sWL1.Trim)
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 MsgBox(ex.Message, vbCritical) : DialogResult = Windows.Forms.DialogResult.Cancel : Me.Close() : Exit Sub
@@ -198,7 +198,7 @@ Partial Public Class GuraeGetPic
 
             Dim sCfg As String = ""
             ' The remembered options are built as one string in a fixed order: the four combo
-            ' indexes, the one-based grade, the checkbox value, then tqr, tqs and tql. The whole
+            ' indexes, the one-based grade, the checkbox value, then n지점선택, n사원고정 and n거래처구분. The whole
             ' string is stored under the key tqp.
             sCfg = util.TRA(cb디엠.SelectedIndex, , , -1, -1) & _
                    util.TRA(cb디엠발송지.SelectedIndex, , , -1, -1) & _
@@ -207,9 +207,9 @@ Partial Public Class GuraeGetPic
                    util.TRA(cb단가등급.SelectedIndex + 1, , , -1, -1)
 
             sCfg = sCfg & util.StrIF(ck선택사항기억.Checked, , )
-            sCfg = sCfg & util.TRA(tqr, , , -1, -1)
-            sCfg = sCfg & util.TRA(tqs, , , -1, -1)
-            sCfg = sCfg & util.TRA(tql, , , -1, -1)
+            sCfg = sCfg & util.TRA(n지점선택, , , -1, -1)
+            sCfg = sCfg & util.TRA(n사원고정, , , -1, -1)
+            sCfg = sCfg & util.TRA(n거래처구분, , , -1, -1)
 
             util.cfg(tqp, sCfg)
         End If
@@ -227,11 +227,11 @@ Partial Public Class GuraeGetPic
     Private Sub bt중복검사_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt중복검사.Click
         Dim oConn As New OleDbConnection(config.ConnStr)
         oConn.Open()
-        tqb = oConn.CreateCommand
-        tqb.CommandText = "SELECT COUNT(*) FROM CODE_GURAE WHERE CODE <> " & tqi & " AND CODE_NAME=?"
-        tqb.Parameters.AddWithValue("@CODE_NAME", tb상호.Text)
+        cmd거래처생성 = oConn.CreateCommand
+        cmd거래처생성.CommandText = "SELECT COUNT(*) FROM CODE_GURAE WHERE CODE <> " & n거래처코드 & " AND CODE_NAME=?"
+        cmd거래처생성.Parameters.AddWithValue("@CODE_NAME", tb상호.Text)
         ' Any count above zero means another record already uses this name.
-        If tqb.ExecuteScalar > 0 Then
+        If cmd거래처생성.ExecuteScalar > 0 Then
             MsgBox("해당 코드의 거래처명은 이미 존재하므로 사용할 수 없습니다.")
         Else
             MsgBox("해당 거래처명은 다른 코드에 존재하지 않는 유니크한 값이므로, 사용할 수 있습니다.")

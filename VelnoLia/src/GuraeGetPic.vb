@@ -169,7 +169,7 @@ Partial Public Class GuraeGetPic
     ''' </summary>
     Public Sub New(ByVal p작업 As String, ByVal p코드 As Integer, ByVal p멀티 As Integer, ByVal p구분 As Integer)
         Me.New()
-        tqh = p작업 : tqi = p코드 : tqj = p멀티 : tql = p구분
+        s작업 = p작업 : n거래처코드 = p코드 : n멀티커넥션 = p멀티 : n거래처구분 = p구분
     End Sub
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
