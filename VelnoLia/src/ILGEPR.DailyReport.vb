@@ -71,23 +71,23 @@ Partial Public Class ILGEPR : Inherits System.Windows.Forms.Form
         End If
 
         Dim i_Page As Int32 = 0
-        ' Each day advances wca by six in total (1 + 1, then either 일계표작성 or +4). For example, a
+        ' Each day advances n진행값 by six in total (1 + 1, then either 일계표작성 or +4). For example, a
         ' difference of 3 days gives a maximum of 18.
         PBar1.Maximum = F날짜차이(MDAY1, wcd) * 6
-        wca = 0
+        n진행값 = 0
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
         Do Until mject.WORKDATE > wcd
-            wca = wca + 1
+            n진행값 = n진행값 + 1
             If mject.is거래처집계 Then mject.F거래처집계(Me, cn, mject.WORKDATE, ck거래처집계_상호순.Checked)
             If mject.ILMAGAMF(True) = False Then cn.Close() : MsgBox("루틴1 장애 - 실행취소" & vbCrLf & "전산실 연락요한번호 000-0000-0000 - 000002.") : Call F작업모드(False) : Exit Sub
-            wca = wca + 1
+            n진행값 = n진행값 + 1
             ' A single-day report always prints, even when there are no slips; in a range, empty
             ' days are skipped.
             If MDAY1 = wcd Or dv전표.Count > 0 Then
                 Call 일계표작성(cn, i_Page, wcv, mject)
                 i_Page = i_Page + 1
             Else
-                wca = wca + 4
+                n진행값 = n진행값 + 4
             End If
 
             ' Moves WORKDATE forward one day. The loop ends once it passes wcd.

@@ -5,7 +5,7 @@ Partial Public Class ILGEPR
     ''' Late-bound controls that rd매출이익리스트_CheckedChanged recolours on every check change, blue when Checked and black
     ''' otherwise, so each element must expose Checked and ForeColor.
     ''' </summary>
-    Dim wbw() As Object
+    Dim a옵션체크목록() As Object
     ''' <summary>
     ''' Gate read by rd매출이익리스트_CheckedChanged and cb간이이익법_SelectedIndexChanged: while it is False, their change events return at once, so setting
     ''' controls from code does not write settings or show messages.
@@ -71,16 +71,16 @@ Partial Public Class ILGEPR
         wcr = New ArrayList
         wcs = New ArrayList
 
-        ' CUSTJAN_DATE_DV takes the slot codes as an ArrayList, so wcn is copied in order; slot n
-        ' of every result list matches wcn(n).
+        ' CUSTJAN_DATE_DV takes the slot codes as an ArrayList, so a거래처코드목록 is copied in order; slot n
+        ' of every result list matches a거래처코드목록(n).
         Dim alSheet As New ArrayList
         Dim alZENDATE As New ArrayList
         Dim alZENCUST As New ArrayList
         Dim alJANDATE As New ArrayList
         Dim alJANCUST As New ArrayList
 
-        For n = 0 To wcn.GetUpperBound(0)
-            alSheet.Add(wcn(n))
+        For n = 0 To a거래처코드목록.GetUpperBound(0)
+            alSheet.Add(a거래처코드목록(n))
         Next
 
         ' Both calls take the same inputs except the last flag. Only the second receives alJANDATE
@@ -106,8 +106,8 @@ Partial Public Class ILGEPR
 
         ' s매출계 is the running group subtotal and is reset after each subtotal row. s매출 is never
         ' reset, so it carries every slot plus the previous-day cash into 판매량계.
-        For n = 0 To wcn.GetUpperBound(0)
-            If wcn(n) > 0 Then
+        For n = 0 To a거래처코드목록.GetUpperBound(0)
+            If a거래처코드목록(n) > 0 Then
                 Dim zendate As Decimal
                 Dim jandate As Decimal
                 Dim zencust As Decimal
@@ -119,7 +119,7 @@ Partial Public Class ILGEPR
                 zencust = alZENCUST(n)
 
                 ' The trailing False marks an ordinary account row; subtotal rows below use True.
-                Me.wcp.Add(New Object() {Me.F거래처명(wcn(n)), _
+                Me.wcp.Add(New Object() {Me.F거래처명(a거래처코드목록(n)), _
                                            zendate, _
                                            jandate, _
                                            jancust, _
@@ -311,14 +311,14 @@ Partial Public Class ILGEPR
         Return nmax
     End Function
     Function F거래처명(ByVal n거래처코드 As Integer, Optional ByRef n거래처구분 As Integer = -1) As String
-        ' Find returns -1 when the code is absent from wct.
-        Dim row As Integer = Me.wct.Find(n거래처코드)
+        ' Find returns -1 when the code is absent from dv거래처.
+        Dim row As Integer = Me.dv거래처.Find(n거래처코드)
 
         If row > -1 Then
             ' The optional ByRef argument receives 거래처구분, or -1 when not found, so callers that
             ' need it must pass a variable.
-            n거래처구분 = Me.wct(row)("거래처구분")
-            Return Me.wct(row)("거래처명")
+            n거래처구분 = Me.dv거래처(row)("거래처구분")
+            Return Me.dv거래처(row)("거래처명")
         Else
             n거래처구분 = -1
             ' An unknown code returns placeholder text ending in the code instead of failing, so
@@ -371,14 +371,14 @@ Partial Public Class ILGEPR
                         ck관리코드표시.CheckedChanged, _
                         ck사원판매현황.CheckedChanged
 
-        ' Every option change recolours all of wbw first, then acts on the sender's Tag.
+        ' Every option change recolours all of a옵션체크목록 first, then acts on the sender's Tag.
         If Not wby Then Exit Sub
         Dim n As Integer
-        For n = 0 To Me.wbw.Length - 1
-            If Me.wbw(n).checked Then
-                Me.wbw(n).ForeColor = Color.Blue
+        For n = 0 To Me.a옵션체크목록.Length - 1
+            If Me.a옵션체크목록(n).checked Then
+                Me.a옵션체크목록(n).ForeColor = Color.Blue
             Else
-                Me.wbw(n).ForeColor = Color.Black
+                Me.a옵션체크목록(n).ForeColor = Color.Black
             End If
         Next n
 
@@ -507,7 +507,7 @@ Partial Public Class ILGEPR
     ''' <summary>
     ''' Start time of the running job in seconds, for the elapsed time on lbTIME.
     ''' </summary>
-    Dim wdu As Integer
+    Dim n시작초 As Integer
 
     ''' <summary>
     ''' True enters job mode: the timer runs, printing is disabled, the progress and done flag are
@@ -517,8 +517,8 @@ Partial Public Class ILGEPR
         Timer1.Enabled = a
         bt인쇄.Enabled = Not a
         If a Then
-            wca = 0 : wcb = False
-            wdu = CInt(ToSECOND(x가상시계))
+            n진행값 = 0 : wcb = False
+            n시작초 = CInt(ToSECOND(x가상시계))
         Else
             Me.Cursor = Cursors.Arrow
         End If
@@ -543,15 +543,15 @@ Partial Public Class ILGEPR
     End Sub
 
     ''' <summary>
-    ''' Shows the progress of the job (wca of PBar1.Maximum) and the elapsed time; once wcb is set,
+    ''' Shows the progress of the job (n진행값 of PBar1.Maximum) and the elapsed time; once wcb is set,
     ''' job mode ends and the print form opens, docked in the main window unless the setting says
     ''' otherwise.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        If PBar1.Maximum > 0 And wca <= PBar1.Maximum Then
-            PBar1.Value = wca : lbPer.Text = ROUND(PBar1.Value / PBar1.Maximum * 100, 1) & "%"
+        If PBar1.Maximum > 0 And n진행값 <= PBar1.Maximum Then
+            PBar1.Value = n진행값 : lbPer.Text = ROUND(PBar1.Value / PBar1.Maximum * 100, 1) & "%"
         End If
-        Dim nScd As Integer = CInt(ToSECOND(x가상시계) - wdu)
+        Dim nScd As Integer = CInt(ToSECOND(x가상시계) - n시작초)
         If nScd > 0 Then lbTIME.Text = ToTIME(nScd, False)
         If wcb Then
             F작업모드(False)

@@ -5,7 +5,7 @@ Partial Public Class ILGEPR
     ''' Incremented once for every slip row read, including rows later left out by the wch check,
     ''' and reset to zero when the progress bar maximum is set.
     ''' </summary>
-    Dim wca As Integer
+    Dim n진행값 As Integer
     ''' <summary>
     ''' Set to True only at the very end of F매출이익리스트, so it stays unchanged when F매출이익리스트 exits early.
     ''' </summary>
@@ -100,7 +100,7 @@ Partial Public Class ILGEPR
         End If
         ' The sort sets the row order inside each day's sheet.
         dv전표.Sort = "FDATE,NO,JJ"
-        PBar1.Maximum = dv전표.Count : wca = 0
+        PBar1.Maximum = dv전표.Count : n진행값 = 0
         Cursor = Cursors.Arrow
         Dim oCount As Integer = 0
         Dim mday As String = MDAY1
@@ -123,7 +123,7 @@ Partial Public Class ILGEPR
                     wcv.a복수쉬트Title.Add({wcv.Title, YEAR4(mday) & "년 " & YOIL(CTOD(mday), False) & "", wci, wcj})
                     .RowCount = 0
                     For idx = 0 To dv전표.Count - 1
-                        wca = wca + 1
+                        n진행값 = n진행값 + 1
                         ZCODE = CType(dv전표(idx).Item("DANGA"), Integer)
                         ss = CType(dv전표(idx).Item("CHAT"), String)
                         ZQTY = CType(dv전표(idx).Item("QTY"), Integer)

@@ -1,9 +1,9 @@
 Imports dc = VelnoLia.modDeclare
 Partial Public Class ILGEPR
 	Inherits System.Windows.Forms.Form
-    Private wcn() As Int32
+    Private a거래처코드목록() As Int32
 
-    Dim wct As System.Data.DataView
+    Dim dv거래처 As System.Data.DataView
 
     Private wcu As System.Data.OleDb.OleDbCommandBuilder
 
@@ -57,12 +57,12 @@ Partial Public Class ILGEPR
         ap = New System.Data.OleDb.OleDbDataAdapter(sql, ParamConn)
         ap.Fill(ds, "거래처")
 
-        wct = New System.Data.DataView(ds.Tables("거래처"))
-        wct.RowStateFilter = DataViewRowState.CurrentRows
-        wct.Sort = "거래처"
+        dv거래처 = New System.Data.DataView(ds.Tables("거래처"))
+        dv거래처.RowStateFilter = DataViewRowState.CurrentRows
+        dv거래처.Sort = "거래처"
 
         '거래처이월
-        wcn = wdn(ParamConn)
+        a거래처코드목록 = wdn(ParamConn)
 
         sql = "select * from 거래처이월 where YM=" & drLEFT(MDAY1, 2)
         ap = New System.Data.OleDb.OleDbDataAdapter(sql, ParamConn)
