@@ -329,7 +329,7 @@ Partial Public Class ILGEPR
 
     End Function
 
-    Private Function wdn(ByVal conn As OleDb.OleDbConnection) As Integer()
+    Private Function F매입처계정목록(ByVal conn As OleDb.OleDbConnection) As Integer()
         '매입처 계정수
         Dim ret As Integer()
         Dim sSql As String

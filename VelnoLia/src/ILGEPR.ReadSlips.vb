@@ -62,7 +62,7 @@ Partial Public Class ILGEPR
         dv거래처.Sort = "거래처"
 
         '거래처이월
-        a거래처코드목록 = wdn(ParamConn)
+        a거래처코드목록 = F매입처계정목록(ParamConn)
 
         sql = "select * from 거래처이월 where YM=" & drLEFT(MDAY1, 2)
         ap = New System.Data.OleDb.OleDbDataAdapter(sql, ParamConn)
