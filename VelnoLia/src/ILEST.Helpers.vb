@@ -27,13 +27,13 @@ Partial Public Class ILEST
     End Function
 
     ''' <summary>
-    ''' The contact text F세이 sends as 담당자 before its own connection opens: vys on a connection
+    ''' The contact text F세이 sends as 담당자 before its own connection opens: F비고문구 on a connection
     ''' of its own.
     ''' </summary>
-    Private Function vyr() As String
+    Private Function F비고문구읽기() As String
         Using conn As New OleDbConnection(config.ConnStr)
             conn.Open()
-            Return vys(conn)
+            Return F비고문구(conn)
         End Using
     End Function
 

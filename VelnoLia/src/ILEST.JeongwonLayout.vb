@@ -19,7 +19,7 @@ Partial Public Class ILEST
     ''' checked ck option appended; xn collects the ctm menu-item fields. xn is added after xm with
     ''' a separator, then the tb기타 text is added last, and trailing whitespace is trimmed.
     ''' </summary>
-    Private Function vys(ByVal sl As OleDbConnection) As String
+    Private Function F비고문구(ByVal sl As OleDbConnection) As String
         Dim xm, xn As String
 
         If d6(9692) Then

@@ -25,7 +25,7 @@ Partial Public Class ILEST
     ''' 7 sentence, supplier details in columns 6 to 11 of rows 3 to 7, a bordered grid in rows 8 to
     ''' 29 and remarks in rows 30 and 31.
     ''' </summary>
-    Private Sub vyc(ByVal pn As Int32)
+    Private Sub F견적서시트작성(ByVal pn As Int32)
         Dim sh As SheetView
         Dim res As String
         Dim ndot As Int32

@@ -146,9 +146,9 @@ Partial Public Class ILEST
             myFps.Cells(i, 4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Next
 
-        ' The contact text from vyr is sent as 담당자. The same key is sent again after the
-        ' connection opens, this time with the vys result.
-        myFps.Cells(2, 0).Text = vyr()
+        ' The contact text from F비고문구읽기 is sent as 담당자. The same key is sent again after the
+        ' connection opens, this time with the F비고문구 result.
+        myFps.Cells(2, 0).Text = F비고문구읽기()
         F행추가(frmPRINT.fpS, "담당자", myFps.Cells(2, 0).Text)
 
         myFps.Cells(2, 4).Font = myFps.Cells(2, 0).Font
@@ -271,7 +271,7 @@ Partial Public Class ILEST
         WorkDBCon.Open()
         Try
 
-        Dim 송장담당자 As String : 송장담당자 = vys(WorkDBCon)
+        Dim 송장담당자 As String : 송장담당자 = F비고문구(WorkDBCon)
 
         F행추가(frmPRINT.fpS, "담당자", 송장담당자)
 

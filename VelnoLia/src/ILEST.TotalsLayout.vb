@@ -98,7 +98,7 @@ Partial Public Class ILEST
             Try
             ' The text returned here is computed once. It is written into the remark cell of every
             ' sheet.
-            vxn = vys(ccc)
+            vxn = F비고문구(ccc)
 
             frm인쇄.MeText양식여백 = InWork & enOkNhWuVuCNOPbMVj.eaFkVdCf4(1818150)
             ' The window title is composed from the work label, customer name, formatted slip date
@@ -247,11 +247,11 @@ Partial Public Class ILEST
                     ' reset the row counter to the later-sheet header row.
                     If ct = -1 Or cJ = nB Then
                         If ct = -1 Then
-                            ' The front sheet comes from its own template. vyc is then called with
+                            ' The front sheet comes from its own template. F견적서시트작성 is then called with
                             ' index 0 for it.
                             frm인쇄.fp.Sheets.Add(fpUTIL.fpClone(fp고정S))
                             ct = ct + 1
-                            vyc(ct)
+                            F견적서시트작성(ct)
                         Else
                             ' Later sheets come from a second template. Each is named with its
                             ' one-based page number, and column 0 is cleared from row 1 to the
