@@ -27,7 +27,7 @@ Partial Public Class Tio전표찾기
     ''' Every sheet pass looks only at rows whose column 0 is ticked and that are visible, so a
     ''' ticked row hidden by a filter is never checked or moved.
     ''' </summary>
-    Private Sub apbj(ByVal a연월일 As Date)
+    Private Sub F전표시트이동(ByVal a연월일 As Date)
         With Me
             Dim arrList As New ArrayList
             Dim i As Integer, a대표일자 As String, a건수 As Integer

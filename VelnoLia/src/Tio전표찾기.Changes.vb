@@ -343,7 +343,7 @@ Partial Public Class Tio전표찾기
     Private Sub bt날짜복사_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt날짜복사.Click
         If Not F변경가능검사(True) Then Exit Sub
 
-        apbj(dt변경일자.Value)
+        F전표시트이동(dt변경일자.Value)
         bt검색_Click(sender, e)
     End Sub
 

@@ -275,7 +275,7 @@ Partial Public Class Tio전표찾기
             ' customer (U). Any other code changes nothing.
             Select Case f.WORK
                 Case "D" : F날짜변경(f.dt1.Value)
-                Case "S" : apbj(f.dt1.Value)
+                Case "S" : F전표시트이동(f.dt1.Value)
                 Case "C" : F사원변경(f.mSa, f.tb사원.Text)
                 Case "K" : F사원삭제()
                 Case "U" : F거래처변경(f.mCust, f.tb거래처.Text)
