@@ -25,9 +25,9 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
     Dim is작업완료 As Boolean
     ''' <summary>
     ''' n작업시작초 holds the ToSECOND(Now) value taken when work mode starts, for the elapsed-time label;
-    ''' ablm is filled by JIGARR만들기, and -1 there cancels printing.
+    ''' n본지점구분 is filled by JIGARR만들기, and -1 there cancels printing.
     ''' </summary>
-    Dim n작업시작초, ablm As Integer
+    Dim n작업시작초, n본지점구분 As Integer
     Dim a지점번호() As Integer '본지점의 지점번호들
     ''' <summary>
     ''' The dt1 and dt2 dates as DTOC strings, which are passed to DemoCheck.
@@ -239,10 +239,10 @@ Partial Public Class JEGODAY : Inherits System.Windows.Forms.Form
         ablp = DTOC(dt2.Value, False, 0)
         ' Printing stops here when DemoCheck rejects the chosen period.
         If DemoCheck(ablo, ablp, ablq, ablr, True) = False Then Exit Sub
-        ' Builds the branch numbers from the list and radio buttons. If ablm comes back as -1, the
+        ' Builds the branch numbers from the list and radio buttons. If n본지점구분 comes back as -1, the
         ' form is put back in idle mode without starting a job.
-        a지점번호 = o지점고정.JIGARR만들기(Me.lst지점, ablm, Me.rd본사.Checked, Me.rd지점.Checked, False)
-        If ablm = -1 Then
+        a지점번호 = o지점고정.JIGARR만들기(Me.lst지점, n본지점구분, Me.rd본사.Checked, Me.rd지점.Checked, False)
+        If n본지점구분 = -1 Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             Call 작업모드설정(False)
             Exit Sub

@@ -6,25 +6,25 @@ Partial Public Class JEGODAY
     Dim ablw As DataTable
     Dim ablx As DataTable
     Dim ably As DataTable
-    Dim ablz As DataTable
-    Dim abma As DataView
+    Dim dt품목 As DataTable
+    Dim dv품목 As DataView
 
     Private abmc As Integer
-    Dim abmd, abme, abmf, abmg, abmh As Decimal
-    Dim abmi, abmj, abmk, abml, abmm As Decimal
-    Dim abmn, abmo, abmp, abmq, abmr As Decimal
-    Dim abms, abmt, abmu, abmv, abmw As Decimal
-    Dim abmx, abmy, abmz, abna, abnb As Decimal
-    Dim abnc, abnd, abne, abnf, abng As Decimal
+    Dim abmd, abme, abmf, abmg, d작업재공량 As Decimal
+    Dim abmi, d금가공, d불량, abml, abmm As Decimal
+    Dim d부적합이동수량, d부적합폐기수량, d부적합수량, abmq, d부적합분류 As Decimal
+    Dim d부적합현재고, abmt, d가감금액, d회수금액, abmw As Decimal
+    Dim d회출고금액, abmy, abmz, d현재고, d전공재고 As Decimal
+    Dim d박스입수, abnd, abne, abnf, abng As Decimal
     Dim abnh, abni, abnk, abnl, abnm As Decimal
-    Dim abnn, abno, abnp, abnq, abnr As Decimal
-    Dim abns, abnt, abnu, abnv, abnw As Decimal
+    Dim abnn, abno, abnp, d전공수량, d당일출고 As Decimal
+    Dim abns, d공량입고, d전도, d미가공, abnw As Decimal
     Dim abnx, abny, abnz As Decimal
-    Dim aboa As String
+    Dim c단위중량 As String
     Dim abob, aboc As Decimal
-    Dim aboi As String
+    Dim c정렬필드 As String
     Dim abom, abon As Boolean
-    Dim aboo As Integer
+    Dim n매입처코드 As Integer
     Dim abow, abpe, abpf As Integer
     Dim abqe, abqf, abqg, abqh, abqi, abqj, abqk, abql, abqm, abqn As Integer
     Dim abqo, abqp, abqq, abqr, abqs, abqt, abqu, abqv, abqw, abqx As Integer
@@ -37,17 +37,17 @@ Partial Public Class JEGODAY
 
     Private Sub rd본지점_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd본지점.CheckedChanged, rd지점.CheckedChanged, rd본사.CheckedChanged
         If rd본사.Checked = True Then
-            ablm = 1
+            n본지점구분 = 1
             lst지점.Visible = False
             bt일괄선택.Visible = False
             bt일괄취소.Visible = False
         ElseIf rd지점.Checked = True Then
-            ablm = 2
+            n본지점구분 = 2
             lst지점.Visible = True
             bt일괄선택.Visible = True
             bt일괄취소.Visible = True
         ElseIf rd본지점.Checked = True Then
-            ablm = 3
+            n본지점구분 = 3
             lst지점.Visible = True
             bt일괄선택.Visible = True
             bt일괄취소.Visible = True
@@ -99,11 +99,11 @@ Partial Public Class JEGODAY
     Private Sub subg_피변수값읽(ByVal row의fp행 As Integer)
         abmc = frm출력.fpS.Cells(row의fp행, abow).Value
         abmi = frm출력.fpS.Cells(row의fp행, abqg).Value
-        abmj = frm출력.fpS.Cells(row의fp행, abqf).Value
-        abmk = frm출력.fpS.Cells(row의fp행, abqe).Value
+        d금가공 = frm출력.fpS.Cells(row의fp행, abqf).Value
+        d불량 = frm출력.fpS.Cells(row의fp행, abqe).Value
         abml = frm출력.fpS.Cells(row의fp행, abqj).Value
-        abnc = frm출력.fpS.Cells(row의fp행, abpf).Value
-        aboa = frm출력.fpS.Cells(row의fp행, abpe).Text
+        d박스입수 = frm출력.fpS.Cells(row의fp행, abpf).Value
+        c단위중량 = frm출력.fpS.Cells(row의fp행, abpe).Text
         abng = frm출력.fpS.Cells(row의fp행, abqk).Value
         abnh = frm출력.fpS.Cells(row의fp행, abql).Value
         abni = frm출력.fpS.Cells(row의fp행, abqm).Value
@@ -113,12 +113,12 @@ Partial Public Class JEGODAY
         abnn = frm출력.fpS.Cells(row의fp행, abqq).Value
         abno = frm출력.fpS.Cells(row의fp행, abqr).Value
         abnp = frm출력.fpS.Cells(row의fp행, abqs).Value
-        abnq = frm출력.fpS.Cells(row의fp행, abqt).Value
-        abnr = frm출력.fpS.Cells(row의fp행, abqu).Value
+        d전공수량 = frm출력.fpS.Cells(row의fp행, abqt).Value
+        d당일출고 = frm출력.fpS.Cells(row의fp행, abqu).Value
         abns = frm출력.fpS.Cells(row의fp행, abqv).Value
-        abnt = frm출력.fpS.Cells(row의fp행, abrc).Value
-        abnu = frm출력.fpS.Cells(row의fp행, abqw).Value
-        abnv = frm출력.fpS.Cells(row의fp행, abqx).Value
+        d공량입고 = frm출력.fpS.Cells(row의fp행, abrc).Value
+        d전도 = frm출력.fpS.Cells(row의fp행, abqw).Value
+        d미가공 = frm출력.fpS.Cells(row의fp행, abqx).Value
         abnw = frm출력.fpS.Cells(row의fp행, abqy).Value
         abnx = frm출력.fpS.Cells(row의fp행, abqz).Value
         abny = frm출력.fpS.Cells(row의fp행, abra).Value
@@ -126,25 +126,25 @@ Partial Public Class JEGODAY
         abob = frm출력.fpS.Cells(row의fp행, abrd).Value
         aboc = frm출력.fpS.Cells(row의fp행, abre).Value
         abmt = frm출력.fpS.Cells(row의fp행, abrf).Value
-        abmu = frm출력.fpS.Cells(row의fp행, abrg).Value
-        abmv = frm출력.fpS.Cells(row의fp행, abrh).Value
+        d가감금액 = frm출력.fpS.Cells(row의fp행, abrg).Value
+        d회수금액 = frm출력.fpS.Cells(row의fp행, abrh).Value
         abmw = frm출력.fpS.Cells(row의fp행, abri).Value
-        abmx = frm출력.fpS.Cells(row의fp행, abrj).Value
+        d회출고금액 = frm출력.fpS.Cells(row의fp행, abrj).Value
         abmy = frm출력.fpS.Cells(row의fp행, abrk).Value
         abmz = frm출력.fpS.Cells(row의fp행, abrl).Value
-        abna = frm출력.fpS.Cells(row의fp행, abrm).Value
-        abnb = frm출력.fpS.Cells(row의fp행, abrn).Value
+        d현재고 = frm출력.fpS.Cells(row의fp행, abrm).Value
+        d전공재고 = frm출력.fpS.Cells(row의fp행, abrn).Value
         abnd = frm출력.fpS.Cells(row의fp행, abro).Value
         abne = util.ABS(CDec(frm출력.fpS.Cells(row의fp행, abrp).Value))
         abnf = abnd - abne
-        abmp = frm출력.fpS.Cells(row의fp행, abqi).Value
+        d부적합수량 = frm출력.fpS.Cells(row의fp행, abqi).Value
         abmq = frm출력.fpS.Cells(row의fp행, abqh).Value
-        abmr = frm출력.fpS.Cells(row의fp행, abrq).Value
-        abms = frm출력.fpS.Cells(row의fp행, abrr).Value
+        d부적합분류 = frm출력.fpS.Cells(row의fp행, abrq).Value
+        d부적합현재고 = frm출력.fpS.Cells(row의fp행, abrr).Value
         If abmc = 99 Then
-            abmd = 0 : abmh = 0
-            abmj = 0 : abmf = 0 : abmg = 0
-            abmm = 0 : abmo = 0
+            abmd = 0 : d작업재공량 = 0
+            d금가공 = 0 : abmf = 0 : abmg = 0
+            abmm = 0 : d부적합폐기수량 = 0
         End If
     End Sub
 
@@ -156,19 +156,19 @@ Partial Public Class JEGODAY
             abmf = 0
             abmg = 0
             abmm = 0
-            abmn = 0
+            d부적합이동수량 = 0
         Else
             abmd = abmi
-            abme = abnq + abnv + abnw + abnx - abnr - abns - abnt - abnu
-            abmm = abmp
-            abmn = abmr - abms
+            abme = d전공수량 + d미가공 + abnw + abnx - d당일출고 - abns - d공량입고 - d전도
+            abmm = d부적합수량
+            d부적합이동수량 = d부적합분류 - d부적합현재고
         End If
-        abmh = abmd + abme
-        abmo = abmm + abmn
+        d작업재공량 = abmd + abme
+        d부적합폐기수량 = abmm + d부적합이동수량
         If abmc = 99 Then
-            abmd = 0 : abmh = 0
-            abmj = 0 : abmf = 0 : abmg = 0
-            abmm = 0 : abmo = 0
+            abmd = 0 : d작업재공량 = 0
+            d금가공 = 0 : abmf = 0 : abmg = 0
+            abmm = 0 : d부적합폐기수량 = 0
         End If
     End Sub
 
@@ -186,32 +186,32 @@ Partial Public Class JEGODAY
         str조건2 = 항목(1)
         str정렬 = 항목(2)
         str정렬명 = 항목(3)
-        aboi = util.STRT(str정렬, "", "")
-        위치 = util.drAT("", aboi, False)
+        c정렬필드 = util.STRT(str정렬, "", "")
+        위치 = util.drAT("", c정렬필드, False)
         If 위치 > 0 Then
-            aboi = util.drLEFT(aboi, 위치 - 1)
+            c정렬필드 = util.drLEFT(c정렬필드, 위치 - 1)
         End If
-        If aboi.ToLower = "" Then
+        If c정렬필드.ToLower = "" Then
             ck소계.Checked = False
             tb소계유효길이.Text = 0
-        ElseIf aboi.ToLower = "" Then
+        ElseIf c정렬필드.ToLower = "" Then
             tb소계유효길이.Text = 0
         End If
         With frm
-            .SubTitle = New String() {util.YEAR4(ablo) & "" & util.YEAR4(ablp), ItemUT.JIG_NAME_PR(ablm, a지점번호), MainUt.P정렬범위(str정렬명, tb품목시작범위.Text, tb품목끝범위.Text, True, True)}
+            .SubTitle = New String() {util.YEAR4(ablo) & "" & util.YEAR4(ablp), ItemUT.JIG_NAME_PR(n본지점구분, a지점번호), MainUt.P정렬범위(str정렬명, tb품목시작범위.Text, tb품목끝범위.Text, True, True)}
         End With
 
         sql = "" & str조건 & "" & str조건2
-        aboo = CInt(util.drVAL(util.drLEFT(lb매입처.Text, 6), True))
-        If aboo > 0 Then
-            sql = sql & "" & aboo
+        n매입처코드 = CInt(util.drVAL(util.drLEFT(lb매입처.Text, 6), True))
+        If n매입처코드 > 0 Then
+            sql = sql & "" & n매입처코드
         End If
         da = New OleDbDataAdapter(sql, cn)
-        ablz = New DataTable
-        da.Fill(ablz)
-        abma = New DataView(ablz)
-        abma.RowStateFilter = DataViewRowState.CurrentRows
-        abma.Sort = util.STRT(str정렬, "", "")
+        dt품목 = New DataTable
+        da.Fill(dt품목)
+        dv품목 = New DataView(dt품목)
+        dv품목.RowStateFilter = DataViewRowState.CurrentRows
+        dv품목.Sort = util.STRT(str정렬, "", "")
 
         str년도 = util.drLEFT(ablo, 2)
         str금년 = util.cYY(config.x가상시계.Year)
@@ -271,7 +271,7 @@ Partial Public Class JEGODAY
 
         ably = New DataTable
         For 순번 = 시작년도 To 끝년도
-            Select Case ablm
+            Select Case n본지점구분
                 Case 1
                     sql = "" & util.cYY(순번) & ""
                 Case 2

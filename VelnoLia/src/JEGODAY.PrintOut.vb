@@ -51,7 +51,7 @@ Partial Public Class JEGODAY
     Private abqd As Integer
 
     ''' <summary>
-    ''' Fills FRM.fpS with one row per item that passes the filters below, reading rows from abma
+    ''' Fills FRM.fpS with one row per item that passes the filters below, reading rows from dv품목
     ''' and using the option controls on this form; conn is not used here. The sheet's row count is
     ''' set to the source size first and cut to the number written at the end. The method has a
     ''' single return path, so it always returns True, and any exception from a cell or conversion
@@ -69,7 +69,7 @@ Partial Public Class JEGODAY
 
         ' Matched rows can never outnumber source rows, so sizing the sheet to the full count
         ' first leaves room for every write.
-        FRM.fpS.RowCount = ablz.Rows.Count
+        FRM.fpS.RowCount = dt품목.Rows.Count
         rowfound = True
 
         ' Example: "10" keeps the first text cell to the length Util.drLEFT gives for 10, while
@@ -96,9 +96,9 @@ Partial Public Class JEGODAY
         ' Starts at -1 so the first match lands on sheet row 0; it then always holds the index of
         ' the last row written.
         intRowCountPrint = -1
-        For irow = 0 To ablz.Rows.Count - 1
+        For irow = 0 To dt품목.Rows.Count - 1
             n진행바 = n진행바 + 1
-            drv = abma(irow)
+            drv = dv품목(irow)
             tmpInt = CInt(drv.Item(Me.aboz))
             intRemCode = CInt(drv.Item(Me.abpi))
             ' Gives the starting verdict; tmpInt is also passed to BASE_PRINT_NORMAL for rows that
@@ -156,8 +156,8 @@ Partial Public Class JEGODAY
             If rowfound Then
                 intRowCountPrint = intRowCountPrint + 1
 
-                strOrigin1 = Util.NullToStr(drv.Item(Me.aboi))
-                ' The row's aboi text goes into column abop, shortened by the length taken from
+                strOrigin1 = Util.NullToStr(drv.Item(Me.c정렬필드))
+                ' The row's c정렬필드 text goes into column abop, shortened by the length taken from
                 ' tb소계유효길이.
                 FRM.fpS.Cells(intRowCountPrint, Me.abop).Value = Util.StrIF(I区턥 <= 0, strOrigin1, Util.drLEFT(strOrigin1, I区턥))
 
@@ -226,8 +226,8 @@ Partial Public Class JEGODAY
                     End If
                 End If
 
-                ' Column abqe is filled only when ablm is 1 or 3.
-                If ablm = 1 Or ablm = 3 Then FRM.fpS.Cells(intRowCountPrint, Me.abqe).Value = drv.Item(Me.abpo)
+                ' Column abqe is filled only when n본지점구분 is 1 or 3.
+                If n본지점구분 = 1 Or n본지점구분 = 3 Then FRM.fpS.Cells(intRowCountPrint, Me.abqe).Value = drv.Item(Me.abpo)
                 ' With config.svFJEGO equal to 2, abpk is copied directly; any other setting hands
                 ' the sheet row and part value to BASE_PRINT_NORMAL.
                 If config.svFJEGO = 2 Then FRM.fpS.Cells(intRowCountPrint, Me.abqf).Value = drv.Item(Me.abpk) Else BASE_PRINT_NORMAL(intRowCountPrint, tmpInt)

@@ -40,12 +40,12 @@ Partial Public Class JEGODAY
             ' leaves spFIELD as it was before this call.
             Select Case cb양식.SelectedIndex + 1
                 Case 1
-                    aboj = FreeFormUtil.F048_품목수불현황
-                    ' The field configuration is read from settings, with aboj(0,0) as the
+                    a필드정의 = FreeFormUtil.F048_품목수불현황
+                    ' The field configuration is read from settings, with a필드정의(0,0) as the
                     ' default. If its leading two-character count parses to 0 (blank or
-                    ' non-numeric), the default layout aboj(0,0) is used instead.
-                    fldcfg = util.cfgRead(CStr(17232 - 15504), aboj(0, 0), "")
-                    If util.drVAL(util.SUBS(fldcfg, 1, 2)) = 0 Then fldcfg = aboj(0, 0)
+                    ' non-numeric), the default layout a필드정의(0,0) is used instead.
+                    fldcfg = util.cfgRead(CStr(17232 - 15504), a필드정의(0, 0), "")
+                    If util.drVAL(util.SUBS(fldcfg, 1, 2)) = 0 Then fldcfg = a필드정의(0, 0)
                     .c환경폭디폴트 = CStr(17232 - 1328)
                     .c환경폰트디폴트 = CStr(17232 - 498)
                     If util.cfgRead(CStr(17232 - 48), "") <> "" Then
@@ -56,24 +56,24 @@ Partial Public Class JEGODAY
                     .Title = .Text
 
                     i필드 = util.drVAL(util.SUBS(fldcfg, 1, 2))
-                    ' The configuration is checked against aboj's upper bound before spFIELD is
+                    ' The configuration is checked against a필드정의's upper bound before spFIELD is
                     ' sized. On failure the method returns before any connection is opened.
-                    If Not FreeFormUtil.CHK_FORM(i필드, aboj.GetUpperBound(0), fldcfg, "") Then
+                    If Not FreeFormUtil.CHK_FORM(i필드, a필드정의.GetUpperBound(0), fldcfg, "") Then
                         Cursor = Cursors.Arrow
                         작업모드설정(False)
                         Exit Sub
                     End If
                     ReDim .spFIELD(i필드 - 1, 4)
                     For i = 1 To i필드
-                        ' Entries sit four characters apart after the count, each a two-digit aboj
+                        ' Entries sit four characters apart after the count, each a two-digit a필드정의
                         ' row index. For "0205xx12", i = 1 reads characters 3–4 ("05") and i = 2
                         ' reads characters 7–8 ("12").
                         k = util.drVAL(util.SUBS(fldcfg, 4 * i - 1, 2))
-                        .spFIELD(i - 1, 0) = aboj(k, 3)
-                        .spFIELD(i - 1, 1) = aboj(k, 2)
-                        .spFIELD(i - 1, 2) = aboj(k, 4)
-                        .spFIELD(i - 1, 3) = aboj(k, 3)
-                        ' Column 4 keeps the aboj row index minus one.
+                        .spFIELD(i - 1, 0) = a필드정의(k, 3)
+                        .spFIELD(i - 1, 1) = a필드정의(k, 2)
+                        .spFIELD(i - 1, 2) = a필드정의(k, 4)
+                        .spFIELD(i - 1, 3) = a필드정의(k, 3)
+                        ' Column 4 keeps the a필드정의 row index minus one.
                         .spFIELD(i - 1, 4) = CStr(k - 1)
                     Next i
                     .F항목변경값불러오기(CStr(18364 + 4014), 0)
@@ -123,8 +123,8 @@ Partial Public Class JEGODAY
                 lb안내.Text = CStr(14224 - 1340)
                 ' CSUNIB is built on the already open connection for the period ablo to ablp. If
                 ' it reports an error, the connection is closed and the method returns.
-                aboh = New CSUNIB(cn, ablo, ablp)
-                If aboh.is오류발생 Then
+                o수불계산 = New CSUNIB(cn, ablo, ablp)
+                If o수불계산.is오류발생 Then
                     Cursor = Cursors.Arrow
                     작업모드설정(False)
                     Exit Sub
@@ -141,12 +141,12 @@ Partial Public Class JEGODAY
             Next i
             snDATE = util.drLEFT(snDATE, snDATE.Length - 1)
 
-            abmb = cn.CreateCommand
-            abmb.CommandText = CStr((15256 - 1668))
+            cmd자료 = cn.CreateCommand
+            cmd자료.CommandText = CStr((15256 - 1668))
 
             ' This count sizes the grid, the loop and the progress bar. A zero count ends the
             ' report with a message.
-            cnt = abmb.ExecuteScalar
+            cnt = cmd자료.ExecuteScalar
             If cnt = 0 Then
                 Cursor = Cursors.Arrow
                 MsgBox(CStr(11134 + 3308))
@@ -167,8 +167,8 @@ Partial Public Class JEGODAY
             ' branch flag is 0 when rd본사 is checked and 1 otherwise.
             nSQL = sql품목수불(CInt(cb품목정렬.SelectedIndex + 1), tb품목시작범위.Text, tb품목끝범위.Text, util.DTOC4(dt1.Value, False), util.DTOC4(dt2.Value, False), util.IntIF(rd본사.Checked, 0, 1), snDATE, nStartdate)
             Try
-                abmb.CommandText = nSQL
-                myReader = abmb.ExecuteReader
+                cmd자료.CommandText = nSQL
+                myReader = cmd자료.ExecuteReader
             Catch ex As Exception
                 Cursor = Cursors.Arrow
                 MsgBox(CStr(17378 + 954))
@@ -187,7 +187,7 @@ Partial Public Class JEGODAY
             j = -1
             ' The supplier code is taken from the first six characters of lb매입처. 0 turns the
             ' supplier filter off.
-            aboo = CInt(util.drVAL(util.drLEFT(lb매입처.Text, 6)))
+            n매입처코드 = CInt(util.drVAL(util.drLEFT(lb매입처.Text, 6)))
 
             For i = 0 To cnt - 1
                 n진행바 += 1
@@ -204,7 +204,7 @@ Partial Public Class JEGODAY
                     F행자료읽기(myReader, i)
                 Else
                     IsOK = MainUt.PART_FOUND(item, k)
-                    If IsOK AndAlso aboo <> 0 AndAlso util.NullToNum(myReader(CStr(9018 + 6078))) <> aboo Then
+                    If IsOK AndAlso n매입처코드 <> 0 AndAlso util.NullToNum(myReader(CStr(9018 + 6078))) <> n매입처코드 Then
                         IsOK = False
                     End If
                     ' Items of kind 99 are dropped only when ck자유품목제외 is checked.
@@ -271,31 +271,31 @@ Partial Public Class JEGODAY
                 frm출력.fpS.Cells(j, abpi).Text = util.NullToStr(myReader(CStr(15590 + 3080)))
 
                 ' These quantities come from fields that F행자료읽기 filled for this row.
-                frm출력.fpS.Cells(j, abrs).Text = util.TRA(absq, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrs).Text = util.TRA(d기초수량, config.xxPICEA)
 
-                ' The same two columns show absr/abss in Case 1 but abth/abtg in Case 2.
+                ' The same two columns show d전입수량/d입고수량 in Case 1 but d반품원가/d입고원가 in Case 2.
                 Select Case cb양식.SelectedIndex + 1
                     Case 1
-                        frm출력.fpS.Cells(j, abrt).Text = util.TRA(absr, config.xxPICEA)
-                        frm출력.fpS.Cells(j, abru).Text = util.TRA(abss, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abrt).Text = util.TRA(d전입수량, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abru).Text = util.TRA(d입고수량, config.xxPICEA)
                     Case 2
-                        frm출력.fpS.Cells(j, abrt).Text = util.TRA(abth, config.xxPICEA)
-                        frm출력.fpS.Cells(j, abru).Text = util.TRA(abtg, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abrt).Text = util.TRA(d반품원가, config.xxPICEA)
+                        frm출력.fpS.Cells(j, abru).Text = util.TRA(d입고원가, config.xxPICEA)
                 End Select
 
-                frm출력.fpS.Cells(j, abrv).Text = util.TRA(abst, config.xxPICEA)
-                frm출력.fpS.Cells(j, abrw).Text = util.TRA(absu, config.xxPICEA)
-                frm출력.fpS.Cells(j, abrx).Text = util.TRA(absv, config.xxPICEA)
-                frm출력.fpS.Cells(j, abry).Text = util.TRA(absw, config.xxPICEA)
-                frm출력.fpS.Cells(j, abrz).Text = util.TRA(absx, config.xxPICEA)
-                frm출력.fpS.Cells(j, absa).Text = util.TRA(absy, config.xxPICEA)
-                frm출력.fpS.Cells(j, absb).Text = util.TRA(absz, config.xxPICEA)
-                frm출력.fpS.Cells(j, absc).Text = util.TRA(abta, config.xxPICEA)
-                frm출력.fpS.Cells(j, absd).Text = util.TRA(abtb, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrv).Text = util.TRA(d이동입고수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrw).Text = util.TRA(d반품수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrx).Text = util.TRA(d부품입고수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, abry).Text = util.TRA(d전출수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, abrz).Text = util.TRA(d출고수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, absa).Text = util.TRA(d이동출고수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, absb).Text = util.TRA(d주문수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, absc).Text = util.TRA(d기말수량, config.xxPICEA)
+                frm출력.fpS.Cells(j, absd).Text = util.TRA(d입출고차이, config.xxPICEA)
 
-                frm출력.fpS.Cells(j, .pos(CStr(11112 + 7235), True)).Text = util.TRA(abti, config.xxPICEA)
-                frm출력.fpS.Cells(j, .pos(CStr(2012 + 11529), True)).Text = util.TRA(abtj, config.xxPICEA)
-                frm출력.fpS.Cells(j, .pos(CStr(7026 + 5972), True)).Text = util.TRA(abtk, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(11112 + 7235), True)).Text = util.TRA(d이동입고원가, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(2012 + 11529), True)).Text = util.TRA(d출고원가, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(7026 + 5972), True)).Text = util.TRA(d이동출고원가, config.xxPICEA)
                 frm출력.fpS.Cells(j, .pos(CStr(2012 + 11524), True)).Text = util.TRA(util.NullToNum(myReader(CStr(5098 + 7450))), config.xxPICEA)
 
                 frm출력.fpS.Cells(j, .pos(CStr(2012 + 11530), True)).Text = ItemUT.ITEMKIND(myReader(CStr(13176 + 1418)))
@@ -305,37 +305,37 @@ Partial Public Class JEGODAY
 
                 abtc = util.NullToNum(myReader(CStr(19074 - 5988)))
 
-                ' abmt and abmu take the amounts F행자료읽기 left in abte and abtf.
-                abmt = abte
-                abmu = abtf
+                ' abmt and d가감금액 take the amounts F행자료읽기 left in d전출원가 and d전입원가.
+                abmt = d전출원가
+                d가감금액 = d전입원가
 
                 frm출력.fpS.Cells(j, absj).Text = util.TRA(abtc, config.xxPICEA)
-                ' Only a positive difference is shown. With abtc = 10 and abtb = 7 the cell shows
+                ' Only a positive difference is shown. With abtc = 10 and d입출고차이 = 7 the cell shows
                 ' 3. With abtc = 5 it stays blank.
-                abtd = abtc - abtb
+                abtd = abtc - d입출고차이
                 If abtd > 0 Then frm출력.fpS.Cells(j, absk).Text = util.TRA(abtd, config.xxPICEA)
 
                 If ck재고금액평가.Checked Then
-                    ' SUNIBF is called for the start date with absq and mode "2", and for the end
-                    ' date with abta and mode "1".
-                    a금액 = SUNIB.SUNIBF(aboh, item, ablo, absq, CStr(2))
-                    cnt금액 = SUNIB.SUNIBF(aboh, item, ablp, abta, CStr(1))
+                    ' SUNIBF is called for the start date with d기초수량 and mode "2", and for the end
+                    ' date with d기말수량 and mode "1".
+                    a금액 = SUNIB.SUNIBF(o수불계산, item, ablo, d기초수량, CStr(2))
+                    cnt금액 = SUNIB.SUNIBF(o수불계산, item, ablp, d기말수량, CStr(1))
                 End If
 
-                ' With valuation on and abmt nonzero, the result is abmt − (a금액 + abmu − cnt금액).
+                ' With valuation on and abmt nonzero, the result is abmt − (a금액 + d가감금액 − cnt금액).
                 ' For example, 1000 − (300 + 800 − 200) = 100. Otherwise it is 0.
                 If Not ck재고금액평가.Checked Or abmt = 0 Then
                     a출력 = 0
                 Else
-                    a출력 = abmt - (a금액 + abmu - cnt금액)
+                    a출력 = abmt - (a금액 + d가감금액 - cnt금액)
                 End If
 
-                frm출력.fpS.Cells(j, .pos(CStr(19204 - 2152), True)).Text = util.TRA(abth, config.xxPICEA)
-                frm출력.fpS.Cells(j, .pos(CStr(4008 + 11816), True)).Text = util.TRA(abtg, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(19204 - 2152), True)).Text = util.TRA(d반품원가, config.xxPICEA)
+                frm출력.fpS.Cells(j, .pos(CStr(4008 + 11816), True)).Text = util.TRA(d입고원가, config.xxPICEA)
                 frm출력.fpS.Cells(j, .pos(CStr(3024 + 11208), True)).Text = util.TRG(cnt금액 - a금액, config.xxPICGUM)
 
                 frm출력.fpS.Cells(j, .pos(CStr(4008 + 11826), True)).Text = util.TRG(abmt, config.xxPICGUM)
-                frm출력.fpS.Cells(j, .pos(CStr(11112 + 7248), True)).Text = util.TRG(abmu, config.xxPICGUM)
+                frm출력.fpS.Cells(j, .pos(CStr(11112 + 7248), True)).Text = util.TRG(d가감금액, config.xxPICGUM)
                 ' Without valuation, the amount cells get fixed texts instead of figures.
                 If Not ck재고금액평가.Checked Then
                     frm출력.fpS.Cells(j, .pos(CStr((14228 - 4052)), True)).Text = CStr(3000 - 320)
@@ -343,11 +343,11 @@ Partial Public Class JEGODAY
                     frm출력.fpS.Cells(j, absf).Text = CStr(16484 + 2668)
                     frm출력.fpS.Cells(j, .pos(CStr(17610 + 2016), True)).Text = CStr((17232 - 1766))
                 Else
-                    ' The unit value is written only when abta is nonzero, which avoids dividing
-                    ' by zero. For example, cnt금액 = 5000 and abta = 20 gives 250. When abta is 0
+                    ' The unit value is written only when d기말수량 is nonzero, which avoids dividing
+                    ' by zero. For example, cnt금액 = 5000 and d기말수량 = 20 gives 250. When d기말수량 is 0
                     ' the cell stays blank.
-                    If abta <> 0 Then
-                        frm출력.fpS.Cells(j, .pos(CStr(9046 + 6976), True)).Text = util.TRA(cnt금액 / abta, config.xxPICEA)
+                    If d기말수량 <> 0 Then
+                        frm출력.fpS.Cells(j, .pos(CStr(9046 + 6976), True)).Text = util.TRA(cnt금액 / d기말수량, config.xxPICEA)
                     End If
                     frm출력.fpS.Cells(j, abse).Text = util.TRG(a금액, config.xxPICGUM)
                     frm출력.fpS.Cells(j, absf).Text = util.TRG(cnt금액, config.xxPICGUM)

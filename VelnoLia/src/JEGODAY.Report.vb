@@ -27,17 +27,17 @@ Partial Public Class JEGODAY
             ' The case values are SelectedIndex + 1, so layouts are numbered from 1. Indexes that
             ' give 5, 6 or 10 fall through to Case Else, and layout 8 is refused outright.
             Case 1
-                ' aboj is the column catalogue. aboj(0, 0) is the configuration key read next.
+                ' a필드정의 is the column catalogue. a필드정의(0, 0) is the configuration key read next.
                 ' Each later row supplies catalogue columns 2, 3 and 4 for one field.
-                aboj = FreeFormUtil.F048_품목수불현황()
+                a필드정의 = FreeFormUtil.F048_품목수불현황()
                 ' tmp is the saved column-layout string. It is empty when nothing has been stored
                 ' under that key.
-                Dim tmp As String = cfgRead("폼", CStr(aboj(0, 0)), "")
+                Dim tmp As String = cfgRead("폼", CStr(a필드정의(0, 0)), "")
 
 
                 ' The first two characters hold the column count. When they read as zero, the key
-                ' text aboj(0, 0) is used as the layout string itself.
-                If drVAL(SUBS(tmp, 1, 2), True) = 0 Then tmp = CStr(aboj(0, 0))
+                ' text a필드정의(0, 0) is used as the layout string itself.
+                If drVAL(SUBS(tmp, 1, 2), True) = 0 Then tmp = CStr(a필드정의(0, 0))
 
                 With frm출력
                     .c환경폭디폴트 = ""
@@ -57,7 +57,7 @@ Partial Public Class JEGODAY
                     ' When CHK_FORM returns 0, the layout string fails its check against the
                     ' catalogue's upper bound. The method then leaves before any database work is
                     ' done.
-                    If CHK_FORM(fc, aboj.GetUpperBound(0), tmp, "") = 0 Then
+                    If CHK_FORM(fc, a필드정의.GetUpperBound(0), tmp, "") = 0 Then
                         Me.Cursor = Cursors.Arrow
                         작업모드설정(0)
                         Exit Sub
@@ -74,10 +74,10 @@ Partial Public Class JEGODAY
                         idx = drVAL(SUBS(tmp, 4 * fcnt - 1, 2), True)
                         ' Slots 0 and 3 both take catalogue column 3, slot 1 takes column 2, slot
                         ' 2 takes column 4, and slot 4 keeps idx - 1.
-                        .spFIELD(fcnt - 1, 0) = aboj(idx, 3)
-                        .spFIELD(fcnt - 1, 1) = aboj(idx, 2)
-                        .spFIELD(fcnt - 1, 2) = aboj(idx, 4)
-                        .spFIELD(fcnt - 1, 3) = aboj(idx, 3)
+                        .spFIELD(fcnt - 1, 0) = a필드정의(idx, 3)
+                        .spFIELD(fcnt - 1, 1) = a필드정의(idx, 2)
+                        .spFIELD(fcnt - 1, 2) = a필드정의(idx, 4)
+                        .spFIELD(fcnt - 1, 3) = a필드정의(idx, 3)
                         .spFIELD(fcnt - 1, 4) = idx - 1
                     Next
 
@@ -390,8 +390,8 @@ Partial Public Class JEGODAY
         ' ablo and ablp, and its is오류발생 flag aborts the whole run.
         If ck재고금액평가.Checked Then '이월금액계산 
             lb안내.Text = "미결단가계산중"
-            aboh = New CSUNIB(conOLE, ablo, ablp)
-            If aboh.is오류발생 Then
+            o수불계산 = New CSUNIB(conOLE, ablo, ablp)
+            If o수불계산.is오류발생 Then
                 Me.Cursor = Cursors.Arrow
                 conOLE.Close()
                 작업모드설정(0)
@@ -413,7 +413,7 @@ Partial Public Class JEGODAY
         Dim CNT As Integer
         ' The progress maximum starts as an estimate. It is raised or lowered after each stage as
         ' real row counts become known, and n진행바 is reset to 0 before loading starts.
-        PBar1.Maximum = ablz.Rows.Count() * 3 + ably.Rows.Count()
+        PBar1.Maximum = dt품목.Rows.Count() * 3 + ably.Rows.Count()
         n진행바 = 0
         lb안내.Text = "일반거래"
         If JEGO_OUT_PRINT(conOLE, frm출력) = 0 Then
@@ -422,9 +422,9 @@ Partial Public Class JEGODAY
             작업모드설정(0)
             Exit Sub
         End If
-        ' Worked example: with 100 rows in ablz and 20 in ably, the first estimate is 320. If JEGO_OUT_PRINT
+        ' Worked example: with 100 rows in dt품목 and 20 in ably, the first estimate is 320. If JEGO_OUT_PRINT
         ' leaves 50 grid rows, the maximum becomes 100 + 20 + 100 = 220.
-        CNT = ablz.Rows.Count()
+        CNT = dt품목.Rows.Count()
         PBar1.Maximum = CNT + ably.Rows.Count() + frm출력.fpS.RowCount * 2
         lb안내.Text = "제조거래"
         ' JEGODAY_CALC's result is not checked, so production loading never aborts the run.

@@ -1,25 +1,25 @@
 Partial Public Class JEGODAY
     Inherits System.Windows.Forms.Form
 
-    Private absq As Decimal
-    Private absr As Decimal
-    Private abss As Decimal
-    Private abst As Decimal
-    Private absu As Decimal
-    Private absv As Decimal
-    Private absw As Decimal
-    Private absx As Decimal
-    Private absy As Decimal
-    Private absz As Decimal
-    Private abta As Decimal
-    Private abtb As Decimal
-    Private abte As Decimal
-    Private abtf As Decimal
-    Private abtg As Decimal
-    Private abth As Decimal
-    Private abti As Decimal
-    Private abtj As Decimal
-    Private abtk As Decimal
+    Private d기초수량 As Decimal
+    Private d전입수량 As Decimal
+    Private d입고수량 As Decimal
+    Private d이동입고수량 As Decimal
+    Private d반품수량 As Decimal
+    Private d부품입고수량 As Decimal
+    Private d전출수량 As Decimal
+    Private d출고수량 As Decimal
+    Private d이동출고수량 As Decimal
+    Private d주문수량 As Decimal
+    Private d기말수량 As Decimal
+    Private d입출고차이 As Decimal
+    Private d전출원가 As Decimal
+    Private d전입원가 As Decimal
+    Private d입고원가 As Decimal
+    Private d반품원가 As Decimal
+    Private d이동입고원가 As Decimal
+    Private d출고원가 As Decimal
+    Private d이동출고원가 As Decimal
 
     ''' <summary>
     ''' The result comes from four steps in order: load the fields, zero some of them for 분류 99,
@@ -32,87 +32,87 @@ Partial Public Class JEGODAY
         If rd본사.Checked Then
             ' Each branch fills the same fields in the same order, so every field always holds the
             ' same measure whichever site is selected.
-            absq = NullToNum(reader.Item("본사기초수량"))
-            absr = NullToNum(reader.Item("본사전입수량"))
-            abss = NullToNum(reader.Item("본사입고수량"))
-            abst = NullToNum(reader.Item("본사이동입고수량"))
-            absu = NullToNum(reader.Item("본사반품수량"))
-            absv = NullToNum(reader.Item("본사부품입고수량"))
+            d기초수량 = NullToNum(reader.Item("본사기초수량"))
+            d전입수량 = NullToNum(reader.Item("본사전입수량"))
+            d입고수량 = NullToNum(reader.Item("본사입고수량"))
+            d이동입고수량 = NullToNum(reader.Item("본사이동입고수량"))
+            d반품수량 = NullToNum(reader.Item("본사반품수량"))
+            d부품입고수량 = NullToNum(reader.Item("본사부품입고수량"))
 
-            absw = NullToNum(reader.Item("본사전출수량"))
-            absx = NullToNum(reader.Item("본사출고수량"))
-            absy = NullToNum(reader.Item("본사이동출고수량"))
-            absz = NullToNum(reader.Item("본사주문수량"))
-            abta = NullToNum(reader.Item("본사기말수량"))
-            abtb = NullToNum(reader.Item("본사입출고차이"))
-            abte = NullToNum(reader.Item("본사전출원가"))
-            abtf = NullToNum(reader.Item("본사전입원가"))
-            abtg = NullToNum(reader.Item("본사입고원가"))
-            abth = NullToNum(reader.Item("본사반품원가"))
-            abti = NullToNum(reader.Item("본사이동입고원가"))
-            abtj = NullToNum(reader.Item("본사출고원가"))
-            abtk = NullToNum(reader.Item("본사이동출고원가"))
+            d전출수량 = NullToNum(reader.Item("본사전출수량"))
+            d출고수량 = NullToNum(reader.Item("본사출고수량"))
+            d이동출고수량 = NullToNum(reader.Item("본사이동출고수량"))
+            d주문수량 = NullToNum(reader.Item("본사주문수량"))
+            d기말수량 = NullToNum(reader.Item("본사기말수량"))
+            d입출고차이 = NullToNum(reader.Item("본사입출고차이"))
+            d전출원가 = NullToNum(reader.Item("본사전출원가"))
+            d전입원가 = NullToNum(reader.Item("본사전입원가"))
+            d입고원가 = NullToNum(reader.Item("본사입고원가"))
+            d반품원가 = NullToNum(reader.Item("본사반품원가"))
+            d이동입고원가 = NullToNum(reader.Item("본사이동입고원가"))
+            d출고원가 = NullToNum(reader.Item("본사출고원가"))
+            d이동출고원가 = NullToNum(reader.Item("본사이동출고원가"))
         ElseIf rd지점.Checked Then
-            absq = NullToNum(reader.Item("지점기초수량"))
-            absr = NullToNum(reader.Item("지점전입수량"))
-            abss = NullToNum(reader.Item("지점입고수량"))
-            abst = NullToNum(reader.Item("지점이동입고수량"))
-            absu = NullToNum(reader.Item("지점반품수량"))
-            absv = NullToNum(reader.Item("지점부품입고수량"))
+            d기초수량 = NullToNum(reader.Item("지점기초수량"))
+            d전입수량 = NullToNum(reader.Item("지점전입수량"))
+            d입고수량 = NullToNum(reader.Item("지점입고수량"))
+            d이동입고수량 = NullToNum(reader.Item("지점이동입고수량"))
+            d반품수량 = NullToNum(reader.Item("지점반품수량"))
+            d부품입고수량 = NullToNum(reader.Item("지점부품입고수량"))
 
-            absw = NullToNum(reader.Item("지점전출수량"))
-            absx = NullToNum(reader.Item("지점출고수량"))
-            absy = NullToNum(reader.Item("지점이동출고수량"))
-            absz = NullToNum(reader.Item("지점주문수량"))
-            abta = NullToNum(reader.Item("지점기말수량"))
-            abtb = NullToNum(reader.Item("지점입출고차이"))
-            abte = NullToNum(reader.Item("지점전출원가"))
-            abtf = NullToNum(reader.Item("지점전입원가"))
-            abtg = NullToNum(reader.Item("지점입고원가"))
-            abth = NullToNum(reader.Item("지점반품원가"))
-            abti = NullToNum(reader.Item("지점이동입고원가"))
-            abtj = NullToNum(reader.Item("지점출고원가"))
-            abtk = NullToNum(reader.Item("지점이동출고원가"))
+            d전출수량 = NullToNum(reader.Item("지점전출수량"))
+            d출고수량 = NullToNum(reader.Item("지점출고수량"))
+            d이동출고수량 = NullToNum(reader.Item("지점이동출고수량"))
+            d주문수량 = NullToNum(reader.Item("지점주문수량"))
+            d기말수량 = NullToNum(reader.Item("지점기말수량"))
+            d입출고차이 = NullToNum(reader.Item("지점입출고차이"))
+            d전출원가 = NullToNum(reader.Item("지점전출원가"))
+            d전입원가 = NullToNum(reader.Item("지점전입원가"))
+            d입고원가 = NullToNum(reader.Item("지점입고원가"))
+            d반품원가 = NullToNum(reader.Item("지점반품원가"))
+            d이동입고원가 = NullToNum(reader.Item("지점이동입고원가"))
+            d출고원가 = NullToNum(reader.Item("지점출고원가"))
+            d이동출고원가 = NullToNum(reader.Item("지점이동출고원가"))
         Else
             ' When neither site button is checked, the two sites are summed. For example, 본사기말수량 5
-            ' plus 지점기말수량 -2 gives abta 3, so one site's negative stock can be offset by the other
+            ' plus 지점기말수량 -2 gives d기말수량 3, so one site's negative stock can be offset by the other
             ' site's stock in the tests below.
-            absq = NullToNum(reader.Item("본사기초수량")) + NullToNum(reader.Item("지점기초수량"))
-            absr = NullToNum(reader.Item("본사전입수량")) + NullToNum(reader.Item("지점전입수량"))
-            abss = NullToNum(reader.Item("본사입고수량")) + NullToNum(reader.Item("지점입고수량"))
-            abst = NullToNum(reader.Item("본사이동입고수량")) + NullToNum(reader.Item("지점이동입고수량"))
-            absu = NullToNum(reader.Item("본사반품수량")) + NullToNum(reader.Item("지점반품수량"))
-            absv = NullToNum(reader.Item("본사부품입고수량")) + NullToNum(reader.Item("지점부품입고수량"))
+            d기초수량 = NullToNum(reader.Item("본사기초수량")) + NullToNum(reader.Item("지점기초수량"))
+            d전입수량 = NullToNum(reader.Item("본사전입수량")) + NullToNum(reader.Item("지점전입수량"))
+            d입고수량 = NullToNum(reader.Item("본사입고수량")) + NullToNum(reader.Item("지점입고수량"))
+            d이동입고수량 = NullToNum(reader.Item("본사이동입고수량")) + NullToNum(reader.Item("지점이동입고수량"))
+            d반품수량 = NullToNum(reader.Item("본사반품수량")) + NullToNum(reader.Item("지점반품수량"))
+            d부품입고수량 = NullToNum(reader.Item("본사부품입고수량")) + NullToNum(reader.Item("지점부품입고수량"))
 
-            absw = NullToNum(reader.Item("본사전출수량")) + NullToNum(reader.Item("지점전출수량"))
-            absx = NullToNum(reader.Item("본사출고수량")) + NullToNum(reader.Item("지점출고수량"))
-            absy = NullToNum(reader.Item("본사이동출고수량")) + NullToNum(reader.Item("지점이동출고수량"))
-            absz = NullToNum(reader.Item("본사주문수량")) + NullToNum(reader.Item("지점주문수량"))
-            abta = NullToNum(reader.Item("본사기말수량")) + NullToNum(reader.Item("지점기말수량"))
-            abtb = NullToNum(reader.Item("본사입출고차이")) + NullToNum(reader.Item("지점입출고차이"))
-            abte = NullToNum(reader.Item("본사전출원가")) + NullToNum(reader.Item("지점전출원가"))
-            abtf = NullToNum(reader.Item("본사전입원가")) + NullToNum(reader.Item("지점전입원가"))
-            abtg = NullToNum(reader.Item("본사입고원가")) + NullToNum(reader.Item("지점입고원가"))
-            abth = NullToNum(reader.Item("본사반품원가")) + NullToNum(reader.Item("지점반품원가"))
-            abti = NullToNum(reader.Item("본사이동입고원가")) + NullToNum(reader.Item("지점이동입고원가"))
-            abtj = NullToNum(reader.Item("본사출고원가")) + NullToNum(reader.Item("지점출고원가"))
-            abtk = NullToNum(reader.Item("본사이동출고원가")) + NullToNum(reader.Item("지점이동출고원가"))
+            d전출수량 = NullToNum(reader.Item("본사전출수량")) + NullToNum(reader.Item("지점전출수량"))
+            d출고수량 = NullToNum(reader.Item("본사출고수량")) + NullToNum(reader.Item("지점출고수량"))
+            d이동출고수량 = NullToNum(reader.Item("본사이동출고수량")) + NullToNum(reader.Item("지점이동출고수량"))
+            d주문수량 = NullToNum(reader.Item("본사주문수량")) + NullToNum(reader.Item("지점주문수량"))
+            d기말수량 = NullToNum(reader.Item("본사기말수량")) + NullToNum(reader.Item("지점기말수량"))
+            d입출고차이 = NullToNum(reader.Item("본사입출고차이")) + NullToNum(reader.Item("지점입출고차이"))
+            d전출원가 = NullToNum(reader.Item("본사전출원가")) + NullToNum(reader.Item("지점전출원가"))
+            d전입원가 = NullToNum(reader.Item("본사전입원가")) + NullToNum(reader.Item("지점전입원가"))
+            d입고원가 = NullToNum(reader.Item("본사입고원가")) + NullToNum(reader.Item("지점입고원가"))
+            d반품원가 = NullToNum(reader.Item("본사반품원가")) + NullToNum(reader.Item("지점반품원가"))
+            d이동입고원가 = NullToNum(reader.Item("본사이동입고원가")) + NullToNum(reader.Item("지점이동입고원가"))
+            d출고원가 = NullToNum(reader.Item("본사출고원가")) + NullToNum(reader.Item("지점출고원가"))
+            d이동출고원가 = NullToNum(reader.Item("본사이동출고원가")) + NullToNum(reader.Item("지점이동출고원가"))
         End If
 
-        ' For rows with 분류 99, opening stock, closing stock and abtb are zeroed before filtering.
+        ' For rows with 분류 99, opening stock, closing stock and d입출고차이 are zeroed before filtering.
         ' Such a row can therefore pass only on movement: it always fails rd기말재고 and rd마이너스현재고only
         ' unless ck전체출력 is checked.
         If reader.Item("분류") = 99 Then
             abmd = 0
-            abmh = 0
-            abmj = 0
+            d작업재공량 = 0
+            d금가공 = 0
             abmf = 0
             abmg = 0
             abmm = 0
-            abmo = 0
-            absq = 0
-            abta = 0
-            abtb = 0
+            d부적합폐기수량 = 0
+            d기초수량 = 0
+            d기말수량 = 0
+            d입출고차이 = 0
         End If
 
         ' This return comes after the fields are loaded, so they still hold this row's values when
@@ -126,59 +126,59 @@ Partial Public Class JEGODAY
         Dim nRet As Boolean = True
 
         ' With ck마이너스재고제외 checked, the tests use > 0, so negative quantities count as no movement
-        ' or no stock. For example, abta -3 with all movements 0 fails rd기말재고 here but passes it
-        ' in the Else branch, where only abta = 0 fails.
+        ' or no stock. For example, d기말수량 -3 with all movements 0 fails rd기말재고 here but passes it
+        ' in the Else branch, where only d기말수량 = 0 fails.
         If ck마이너스재고제외.Checked Then
-            ' Movement means any of absr, abss, abst, absw, absx or absy. absu, absv and absz are
+            ' Movement means any of d전입수량, d입고수량, d이동입고수량, d전출수량, d출고수량 or d이동출고수량. d반품수량, d부품입고수량 and d주문수량 are
             ' not part of any test.
-            If nRet AndAlso rd입출고있는품목only.Checked AndAlso Not (absr > 0 Or abss > 0 Or abst > 0 Or absw > 0 Or absx > 0 Or absy > 0) Then
+            If nRet AndAlso rd입출고있는품목only.Checked AndAlso Not (d전입수량 > 0 Or d입고수량 > 0 Or d이동입고수량 > 0 Or d전출수량 > 0 Or d출고수량 > 0 Or d이동출고수량 > 0) Then
                 nRet = False
             End If
 
-            If nRet AndAlso rd기말재고.Checked AndAlso abta <= 0 Then
+            If nRet AndAlso rd기말재고.Checked AndAlso d기말수량 <= 0 Then
                 nRet = False
             End If
 
-            If nRet AndAlso rd입출고OR재고있는품목only.Checked AndAlso Not ((absr > 0 Or abss > 0 Or abst > 0 Or absw > 0 Or absx > 0 Or absy > 0 Or abta > 0)) Then
+            If nRet AndAlso rd입출고OR재고있는품목only.Checked AndAlso Not ((d전입수량 > 0 Or d입고수량 > 0 Or d이동입고수량 > 0 Or d전출수량 > 0 Or d출고수량 > 0 Or d이동출고수량 > 0 Or d기말수량 > 0)) Then
                 nRet = False
             End If
 
             ' Both conditions must hold here: some movement and positive closing stock.
-            If nRet AndAlso rd입출고AND재고있는품목only.Checked AndAlso Not (((absr > 0 Or abss > 0 Or abst > 0 Or absw > 0 Or absx > 0 Or absy > 0) And (abta > 0))) Then
+            If nRet AndAlso rd입출고AND재고있는품목only.Checked AndAlso Not (((d전입수량 > 0 Or d입고수량 > 0 Or d이동입고수량 > 0 Or d전출수량 > 0 Or d출고수량 > 0 Or d이동출고수량 > 0) And (d기말수량 > 0))) Then
                 nRet = False
             End If
 
             ' The row passes only with no movement at all and positive closing stock. For example,
-            ' all movements 0 with abta 4 passes, but abss 1 fails.
-            If nRet AndAlso rd입출고없고재고있는품목only.Checked AndAlso Not (absr = 0 And abss = 0 And abst = 0 And absw = 0 And absx = 0 And absy = 0 And abta > 0) Then
+            ' all movements 0 with d기말수량 4 passes, but d입고수량 1 fails.
+            If nRet AndAlso rd입출고없고재고있는품목only.Checked AndAlso Not (d전입수량 = 0 And d입고수량 = 0 And d이동입고수량 = 0 And d전출수량 = 0 And d출고수량 = 0 And d이동출고수량 = 0 And d기말수량 > 0) Then
                 nRet = False
             End If
         Else
             ' This branch uses <> 0, so any nonzero value counts whatever its sign.
-            If nRet AndAlso rd입출고있는품목only.Checked AndAlso Not (absr <> 0 Or abss <> 0 Or abst <> 0 Or absw <> 0 Or absx <> 0 Or absy <> 0) Then
+            If nRet AndAlso rd입출고있는품목only.Checked AndAlso Not (d전입수량 <> 0 Or d입고수량 <> 0 Or d이동입고수량 <> 0 Or d전출수량 <> 0 Or d출고수량 <> 0 Or d이동출고수량 <> 0) Then
                 nRet = False
             End If
 
-            If nRet AndAlso rd기말재고.Checked AndAlso abta = 0 Then
+            If nRet AndAlso rd기말재고.Checked AndAlso d기말수량 = 0 Then
                 nRet = False
             End If
 
-            If nRet AndAlso rd입출고OR재고있는품목only.Checked AndAlso Not ((absr <> 0 Or abss <> 0 Or abst <> 0 Or absw <> 0 Or absx <> 0 Or absy <> 0 Or abta <> 0)) Then
+            If nRet AndAlso rd입출고OR재고있는품목only.Checked AndAlso Not ((d전입수량 <> 0 Or d입고수량 <> 0 Or d이동입고수량 <> 0 Or d전출수량 <> 0 Or d출고수량 <> 0 Or d이동출고수량 <> 0 Or d기말수량 <> 0)) Then
                 nRet = False
             End If
 
-            If nRet AndAlso rd입출고AND재고있는품목only.Checked AndAlso Not (((absr <> 0 Or abss <> 0 Or abst <> 0 Or absw <> 0 Or absx <> 0 Or absy <> 0) And (abta <> 0))) Then
+            If nRet AndAlso rd입출고AND재고있는품목only.Checked AndAlso Not (((d전입수량 <> 0 Or d입고수량 <> 0 Or d이동입고수량 <> 0 Or d전출수량 <> 0 Or d출고수량 <> 0 Or d이동출고수량 <> 0) And (d기말수량 <> 0))) Then
                 nRet = False
             End If
 
-            If nRet AndAlso rd입출고없고재고있는품목only.Checked AndAlso Not (absr = 0 And abss = 0 And abst = 0 And absw = 0 And absx = 0 And absy = 0 And abta <> 0) Then
+            If nRet AndAlso rd입출고없고재고있는품목only.Checked AndAlso Not (d전입수량 = 0 And d입고수량 = 0 And d이동입고수량 = 0 And d전출수량 = 0 And d출고수량 = 0 And d이동출고수량 = 0 And d기말수량 <> 0) Then
                 nRet = False
             End If
         End If
 
         ' This test runs after either branch, whether or not ck마이너스재고제외 is checked. It keeps only
-        ' rows whose abtb is below zero: abtb -1 passes, while 0 or more fails.
-        If nRet AndAlso rd마이너스현재고only.Checked AndAlso Not abtb < 0 Then
+        ' rows whose d입출고차이 is below zero: d입출고차이 -1 passes, while 0 or more fails.
+        If nRet AndAlso rd마이너스현재고only.Checked AndAlso Not d입출고차이 < 0 Then
             nRet = False
         End If
 

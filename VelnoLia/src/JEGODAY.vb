@@ -100,7 +100,7 @@ Partial Public Class JEGODAY
     ''' OleDb commands use positional question-mark parameters; parameter names are ignored, so
     ''' parameters must be added in the same order as the marks appear in the SQL text.
     ''' </summary>
-    Private abmb As System.Data.OleDb.OleDbCommand
+    Private cmd자료 As System.Data.OleDb.OleDbCommand
     ''' <summary>
     ''' Each of these totals starts at zero; Decimal keeps sums of money and quantities exact in
     ''' base ten, so for example adding 0.1 ten times gives exactly 1.0, where Double would not.
@@ -111,12 +111,12 @@ Partial Public Class JEGODAY
     ''' contributes nothing unless these are set.
     ''' </summary>
     Private abod As Integer
-    Private aboh As CSUNIB
+    Private o수불계산 As CSUNIB
     ''' <summary>
     ''' Under Option Strict On an untyped System.Array cannot be indexed late-bound, so elements are
     ''' reached through GetValue and SetValue with explicit conversions of the returned Object.
     ''' </summary>
-    Private aboj As System.Array
+    Private a필드정의 As System.Array
     ''' <summary>
     ''' All column fields start at zero, so a column index that was never set points at the first
     ''' column rather than failing.
