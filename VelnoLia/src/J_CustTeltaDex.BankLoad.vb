@@ -15,13 +15,13 @@ Partial Public Class J_CustTeltaDex
     ''' F거래처찾기_Click writes indexes 0 to 2 without allocating, so the array must already have at least three
     ''' elements.
     ''' </summary>
-    Private aaep() As String
+    Private a거래처정보() As String
 
     ''' <summary>
-    ''' aaeu and aaev are overwritten for every row in aail with that row's 구분 and 상대출금구분, so after
+    ''' c행구분 and c상대출금구분 are overwritten for every row in aail with that row's 구분 and 상대출금구분, so after
     ''' a load they hold the last row's values; aaex is set by F거래처찾기_Click once a partner is chosen.
     ''' </summary>
-    Private aaeu, aaev, aaex As String
+    Private c행구분, c상대출금구분, aaex As String
 
 
     Private Sub aail()
@@ -218,18 +218,18 @@ Partial Public Class J_CustTeltaDex
                         fpS.Cells(j, aaef.pos("변경순번", True, True)).Text = NullToNum(.Item("변경순번"))
                     End If
 
-                    aaeu = NullToStr(.Item("구분"))
-                    aaev = NullToStr(.Item("상대출금구분"))
+                    c행구분 = NullToStr(.Item("구분"))
+                    c상대출금구분 = NullToStr(.Item("상대출금구분"))
 
                     ' F행채우기 receives the sheet, the row index and this row's 구분.
-                    F행채우기(fpS, j, aaeu)
+                    F행채우기(fpS, j, c행구분)
 
-                    fpS.Cells(j, aaef.pos("상대출금구분", True, True)).Text = aaev
+                    fpS.Cells(j, aaef.pos("상대출금구분", True, True)).Text = c상대출금구분
 
                     fpS.Cells(j, aaef.pos("상대출금", True, True)).Value = NullToNum(.Item("출금금액"))
 
 
-                    fpS.Cells(j, aaef.pos("상대입금구분", True, True)).Text = aaev
+                    fpS.Cells(j, aaef.pos("상대입금구분", True, True)).Text = c상대출금구분
 
                     ' This runs after the state coloring, so 언어 = 1 turns the whole row gray and
                     ' overrides the orange-red or blue marks.
@@ -280,11 +280,11 @@ Partial Public Class J_CustTeltaDex
             Dim arr거래처() As String
             ' Only the first returned row is used, and only its first three columns.
             arr거래처 = New String() {CStr(sp거래처.retArr(0, 0)), CStr(sp거래처.retArr(0, 1)), CStr(sp거래처.retArr(0, 2))}
-            ' A code that isn't positive leaves the box, the label and aaep unchanged.
+            ' A code that isn't positive leaves the box, the label and a거래처정보 unchanged.
             If drVAL(arr거래처(0), True) <= 0 Then Exit Sub
-            aaep(0) = arr거래처(0).ToString
-            aaep(1) = arr거래처(1).ToString
-            aaep(2) = arr거래처(2).ToString
+            a거래처정보(0) = arr거래처(0).ToString
+            a거래처정보(1) = arr거래처(1).ToString
+            a거래처정보(2) = arr거래처(2).ToString
 
             tb거래처.Text = arr거래처(1).ToString
             lb거래처코드.Text = arr거래처(0).ToString

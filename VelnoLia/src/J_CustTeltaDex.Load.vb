@@ -28,22 +28,22 @@ Partial Public Class J_CustTeltaDex
     Private aadv As String
     Private aadw As String
     Private aadx As String
-    Private aady As String
-    Private aadz As String
-    Private aaea As String
-    Private aaeb As String
-    Private aaec As String
-    Private aaed As String
-    Private aaee() As String
+    Private c읽은화면배치 As String
+    Private c읽은은행선택 As String
+    Private c읽은분할위치 As String
+    Private c읽은사원코드 As String
+    Private c입력유지설정 As String
+    Private c읽은값 As String
+    Private a입력유지() As String
     ''' <summary>
     ''' Helper for the main order grid fp; its field and extend arrays are also copied to the
     ''' deposit grid, so column indexes from aaef.pos are used on every grid.
     ''' </summary>
     Private aaef As fp유틸
-    Private aaeg As fp유틸
-    Private aaeh As fp유틸
-    Private aaer As String
-    Private aaes As String
+    Private f가수금 As fp유틸
+    Private f복사 As fp유틸
+    Private c사원코드 As String
+    Private c사원명 As String
     Private aaey As String
     Private aafg As String
     Private aafh As FarPoint.Win.Spread.CellType.CheckBoxCellType
@@ -109,7 +109,7 @@ Partial Public Class J_CustTeltaDex
         aaef.fp정의(False, True)
 
 
-        aaeh = New fp유틸(fpCopy)
+        f복사 = New fp유틸(fpCopy)
         ' Same field list as the main grid, but given its own helper so it can take a different
         ' extend set.
         Dim FL복사(,) As String = { _
@@ -132,19 +132,19 @@ Partial Public Class J_CustTeltaDex
              {"배송SMS", "", ""}, _
              {"메모", config.xxPICGUM, ""}, _
              {"배송", "", ""}}
-        aaeh.spFIELD = FL복사
+        f복사.spFIELD = FL복사
         ' A zero-length two-dimensional array, so the copy grid gets no barcode extension columns.
         Dim EX복사(-1, -1) As String
-        aaeh.spEXTEND = EX복사
-        aaeh.fp정의(False, True)
+        f복사.spEXTEND = EX복사
+        f복사.fp정의(False, True)
 
 
-        aaeg = New fp유틸(fp가수금)
+        f가수금 = New fp유틸(fp가수금)
         ' The deposit grid reuses the main grid's arrays by reference, so both grids have the same
         ' column layout and the same column count.
-        aaeg.spFIELD = aaef.spFIELD
-        aaeg.spEXTEND = aaef.spEXTEND
-        aaeg.fp정의(False, True)
+        f가수금.spFIELD = aaef.spFIELD
+        f가수금.spEXTEND = aaef.spEXTEND
+        f가수금.fp정의(False, True)
 
         fpS.Columns(aaef.pos(cfg유니크, True, True)).Visible = False
         fp가수금S.Columns(aaef.pos(cfg유니크, True, True)).Visible = False
@@ -259,8 +259,8 @@ Partial Public Class J_CustTeltaDex
         If x사원고정 > 0 And cfg숫자("alwaysFixSACode", "고정", "") <> 1 Then
             lb사원코드1.Text = x사원고정
             tb사원1.Text = SaRead("고정", x사원고정, False)
-            aaes = tb사원1.Text
-            aaer = x사원고정
+            c사원명 = tb사원1.Text
+            c사원코드 = x사원고정
             tb사원1.Enabled = False
             btn사원찾기1.Enabled = False
             Panel6.BackColor = Color.WhiteSmoke
@@ -295,87 +295,87 @@ Partial Public Class J_CustTeltaDex
     Private Sub cfg사용자지정()
 
 
-        aady = cfgRead(aads, aadm, "")
-        aadz = cfgRead(aadt, aadn, "")
-        aaea = cfgRead(aadu, aado, "")
-        aaeb = cfgRead(aadv, aadp, "")
+        c읽은화면배치 = cfgRead(aads, aadm, "")
+        c읽은은행선택 = cfgRead(aadt, aadn, "")
+        c읽은분할위치 = cfgRead(aadu, aado, "")
+        c읽은사원코드 = cfgRead(aadv, aadp, "")
         aafg = cfgRead(aadw, aadq, "")
-        aaec = cfgRead(aadx, aadr, "")
-        If aady.Trim = "" Then aady = aadm
-        If aadz.Trim = "" Then aadz = aadn
-        If aaea.Trim = "" Then aaea = aado
-        If aaeb.Trim = "" Then aaeb = aadp
+        c입력유지설정 = cfgRead(aadx, aadr, "")
+        If c읽은화면배치.Trim = "" Then c읽은화면배치 = aadm
+        If c읽은은행선택.Trim = "" Then c읽은은행선택 = aadn
+        If c읽은분할위치.Trim = "" Then c읽은분할위치 = aado
+        If c읽은사원코드.Trim = "" Then c읽은사원코드 = aadp
         If aafg.Trim = "" Then aafg = aadq
-        If aaec.Trim = "" Then aaec = aadr
+        If c입력유지설정.Trim = "" Then c입력유지설정 = aadr
 
         '화면크기조절 관련
 
-        F폼조정_독립(Me, drVAL(SUBS(aady, 9, 5), True), _
-                                    drVAL(SUBS(aady, 14, 5), True), _
-                                    drVAL(SUBS(aady, 5, 4), True), _
-                                    drVAL(SUBS(aady, 1, 4), True), False)
+        F폼조정_독립(Me, drVAL(SUBS(c읽은화면배치, 9, 5), True), _
+                                    drVAL(SUBS(c읽은화면배치, 14, 5), True), _
+                                    drVAL(SUBS(c읽은화면배치, 5, 4), True), _
+                                    drVAL(SUBS(c읽은화면배치, 1, 4), True), False)
 
         '그리드 너비조절
-        aaed = SUBS(aady, 19, 10000000)
+        c읽은값 = SUBS(c읽은화면배치, 19, 10000000)
         ' If the saved string has nothing after character 18, the column widths come from the
         ' default layout instead.
-        If aaed.Trim.Length = 0 Then aaed = SUBS(aadm, 19, 10000000)
+        If c읽은값.Trim.Length = 0 Then c읽은값 = SUBS(aadm, 19, 10000000)
         For i As Integer = 0 To fpS.Columns.Count - 1
             ' Each column takes three characters. Column 2, for example, reads characters 7–9, so
             ' "085" gives 85. A value of zero or below gives 30.
-            Dim aa너비 As Integer = drVAL(SUBS(aaed, i * 3 + 1, 3), True)
+            Dim aa너비 As Integer = drVAL(SUBS(c읽은값, i * 3 + 1, 3), True)
             fpS.Columns(i).Width = IIf(aa너비 <= 0, 30, aa너비)
             fp가수금S.Columns(i).Width = IIf(aa너비 <= 0, 30, aa너비)
         Next
-        Dim aa번호 As String = SUBS(aaed, fpS.Columns.Count * 3 + 1, 10000000)
+        Dim aa번호 As String = SUBS(c읽은값, fpS.Columns.Count * 3 + 1, 10000000)
 
 
         '은행명 설정
-        aaed = aadz
+        c읽은값 = c읽은은행선택
         Try
             ' The first three characters are the bank index. If the index is out of range, the
             ' exception is caught and the first bank is selected.
-            cb은행명.SelectedIndex = drVAL(SUBS(aaed, 1, 3), True)
+            cb은행명.SelectedIndex = drVAL(SUBS(c읽은값, 1, 3), True)
         Catch ex As Exception
             cb은행명.SelectedIndex = 0
         End Try
 
         '가려진후 남아있는 거래처/거래원장 너비조절
-        aaed = aaea
+        c읽은값 = c읽은분할위치
         Try
             ' The divider position is stored the same way. If setting it fails, the default string
             ' aado is used instead.
-            SplitContainer1.SplitterDistance = drVAL(SUBS(aaed, 1, 3), True)
+            SplitContainer1.SplitterDistance = drVAL(SUBS(c읽은값, 1, 3), True)
         Catch ex As Exception
             SplitContainer1.SplitterDistance = aado
         End Try
 
         '기관에 따라 사원체크
         If x사원고정 = 0 And cfg숫자("alwaysFixSACode2", "고정2", "") <> 1 Then
-            aaed = aaeb
-            Dim sacode As Integer = drVAL(aaed, True)
+            c읽은값 = c읽은사원코드
+            Dim sacode As Integer = drVAL(c읽은값, True)
             ' A positive saved employee code is looked up with SaRead and shown. Zero, or a failed
             ' lookup, clears the employee.
             Try
-                If drVAL(aaed, True) > 0 Then
-                    aaes = SaRead("가상", drVAL(aaed, True), False)
-                    aaer = drVAL(aaed, True)
-                    tb사원1.Text = aaes
-                    lb사원코드1.Text = aaer
+                If drVAL(c읽은값, True) > 0 Then
+                    c사원명 = SaRead("가상", drVAL(c읽은값, True), False)
+                    c사원코드 = drVAL(c읽은값, True)
+                    tb사원1.Text = c사원명
+                    lb사원코드1.Text = c사원코드
                 Else
-                    aaes = ""
-                    aaer = 0
+                    c사원명 = ""
+                    c사원코드 = 0
                 End If
 
             Catch ex As Exception
-                aaes = ""
-                aaer = 0
+                c사원명 = ""
+                c사원코드 = 0
             End Try
         End If
 
 
         'dontDeleteCheck 기관종류
-        aaee = drSPLIT(aaec, "[!@#구분자#@!]", 5, 1000)
+        a입력유지 = drSPLIT(c입력유지설정, "[!@#구분자#@!]", 5, 1000)
 
         '조회시작치 조절
         Try

@@ -242,7 +242,7 @@ Partial Public Class J_CustTeltaDex : Inherits System.Windows.Forms.Form
             dr = Nothing
         End If
 
-        aajd(dbcon)
+        F가수금그리드채우기(dbcon)
 
         ' mk_aldavel is set only for the last ticked row, so the slip dialog opens once per batch and
         ' is then cleared.

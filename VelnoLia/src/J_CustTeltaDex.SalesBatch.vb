@@ -5,18 +5,18 @@ Imports System.Data.OleDb
 Partial Public Class J_CustTeltaDex
     Inherits System.Windows.Forms.Form
 
-    Private aaco As System.Data.OleDb.OleDbCommand
+    Private cmd전표 As System.Data.OleDb.OleDbCommand
     Private aacu As Integer
 
     Private aafk As Boolean
-    Private aafl As Boolean
+    Private is그룹번호발급 As Boolean
     Private aafm As Boolean
-    Private aafn As String
+    Private c직전거래처 As String
     Private aafo As Integer
     Private aafq As Integer
     Private aafr As Integer
 
-    Private Sub aajd(a As System.Data.OleDb.OleDbConnection)
+    Private Sub F가수금그리드채우기(a As System.Data.OleDb.OleDbConnection)
         Dim da As System.Data.OleDb.OleDbDataAdapter
         Dim 입력Cnt As Integer, 입력Cntb1 As Integer, uncnt16 As Integer, uncntb1 As Integer
         Dim RtnDS As DataTable
@@ -90,10 +90,10 @@ Partial Public Class J_CustTeltaDex
                     fp가수금S.Cells(i, aaef.pos(drno("2222380"), True, True)).ForeColor = Color.Blue
                     un16b1 += un16b1_1 : tot_16b1 += un16b1_1 : uncntb1 += 1 : 입력Cntb1 += 1
                 End If
-                aaeu = NullToStr(dr(drno("2222390")))
-                aaev = NullToStr(dr(drno("2222404")))
-                fp가수금S.Cells(i, aaef.pos(drno("2222418"), True, True)).Text = aaev     '적요
-                F행채우기(fp가수금S, i, aaeu)
+                c행구분 = NullToStr(dr(drno("2222390")))
+                c상대출금구분 = NullToStr(dr(drno("2222404")))
+                fp가수금S.Cells(i, aaef.pos(drno("2222418"), True, True)).Text = c상대출금구분     '적요
+                F행채우기(fp가수금S, i, c행구분)
                 dr = Nothing
             Next
             lb가수금_가지급금.Text = drno("2222426") & TRA(un16, drno("2222438"), drno("2222472"), -1, -1).Trim _
@@ -108,14 +108,14 @@ Partial Public Class J_CustTeltaDex
 
     Private Sub F입력란초기화()
         If drControl(12188) Then
-            If Convert.ToInt32(aaee(0)) = 0 Then tb거래처.Text = "" : lb거래처코드.Text = ""
-            If Convert.ToInt32(aaee(1)) = 0 Then tb품명.Text = "" : lb품목코드.Text = "" : tb규격.Text = ""
-            If Convert.ToInt32(aaee(3)) = 0 Then tb계정.Text = "" : lb계정코드.Text = ""
+            If Convert.ToInt32(a입력유지(0)) = 0 Then tb거래처.Text = "" : lb거래처코드.Text = ""
+            If Convert.ToInt32(a입력유지(1)) = 0 Then tb품명.Text = "" : lb품목코드.Text = "" : tb규격.Text = ""
+            If Convert.ToInt32(a입력유지(3)) = 0 Then tb계정.Text = "" : lb계정코드.Text = ""
             If config.x사원고정 > 0 And Not cfg숫자(drno("2222658"), drno("2222680"), "") = 1 Then
             ElseIf cfg숫자(drno("2222686"), drno("2222708"), "") <> 1 Then
-                If Convert.ToInt32(aaee(2)) = 0 Then tb사원1.Text = "" : lb사원코드1.Text = ""
+                If Convert.ToInt32(a입력유지(2)) = 0 Then tb사원1.Text = "" : lb사원코드1.Text = ""
             End If
-            If NullToNum(aaee(4)) = 0 Then tb적요.Text = ""
+            If NullToNum(a입력유지(4)) = 0 Then tb적요.Text = ""
         End If
     End Sub
 
@@ -129,13 +129,13 @@ Partial Public Class J_CustTeltaDex
         Dim 연결객체 As System.Data.OleDb.OleDbConnection, ttt As Boolean
         Dim 그룹번호 As Integer
         If drControl(12192) Then
-            aadj = Now : aafk = False : aafl = False : aafm = False : aafo = 0 : aafq = 0 : aafn = "" : aafr = 0
+            aadj = Now : aafk = False : is그룹번호발급 = False : aafm = False : aafo = 0 : aafq = 0 : c직전거래처 = "" : aafr = 0
             If fpS.RowCount = 0 Then Exit Sub
             For i = 0 To fpS.RowCount - 1
                 If fpS.Cells(i, aaef.pos("", True, True)).Value = True Then
                     Cust_List = SUBS(fpS.Cells(i, aaef.pos(drno("2222714"), True, True)).Text, 3, 8)
                     aafo += drVAL(fpS.Cells(i, aaef.pos(drno("2222722"), True, True)).Text, True)
-                    If aafn <> Cust_List And aafn <> "" Then
+                    If c직전거래처 <> Cust_List And c직전거래처 <> "" Then
                         MsgBox(drno("2222732")) : Exit Sub
                     End If
                     If drVAL(fpS.Cells(i, aaef.pos(drno("2222754"), True, True)).Text, True) = 1 Then
@@ -149,7 +149,7 @@ Partial Public Class J_CustTeltaDex
                     If drVAL(lb거래처코드.Text, True) = 0 Then
                         MsgBox(drno("2222946")) : Exit Sub
                     End If
-                    If aaep(1) = "" Then MsgBox(drno("2222968")) : Exit Sub
+                    If a거래처정보(1) = "" Then MsgBox(drno("2222968")) : Exit Sub
                     If drVAL(lb품목코드.Text, True) = 0 And ttt = False Then
                         If MsgBox(drno("2222986"), MsgBoxStyle.YesNo, drno("2223042")) = MsgBoxResult.No Then Exit Sub
                         ttt = True
@@ -157,13 +157,13 @@ Partial Public Class J_CustTeltaDex
                     실행여부 = True
                     ChkCnt += 1
                     aafq += 1 'aafq 는 총품목수 이다.
-                    aafn = Cust_List
+                    c직전거래처 = Cust_List
                 End If
             Next
             If 실행여부 = False Then MsgBox(drno("2223054")) : Exit Sub
             연결객체 = New System.Data.OleDb.OleDbConnection(config.ConnStr)
             Try
-            연결객체.Open() : aaco = 연결객체.CreateCommand()   '명령객체 생성
+            연결객체.Open() : cmd전표 = 연결객체.CreateCommand()   '명령객체 생성
 
             Dim 전표번호 As Integer = 1 : aafq -= 1
             For i = 0 To fpS.RowCount - 1
@@ -172,16 +172,16 @@ Partial Public Class J_CustTeltaDex
                     If 전표번호 = cnt Then aafk = True
                     If ChkCnt = cnt Then aafm = True
                     Cust_List = SUBS(fpS.Cells(i, aaef.pos(drno("2223094"), True, True)).Text, 3, 8)
-                    If aafl = False Then
-                        그룹번호 = J_F신규번호(연결객체, Cust_List, aaco)
-                        aafl = True
+                    If is그룹번호발급 = False Then
+                        그룹번호 = J_F신규번호(연결객체, Cust_List, cmd전표)
+                        is그룹번호발급 = True
                     End If
                     aafr += 1
-                    F그룹행전표저장(i, 그룹번호, 연결객체, aaco)
+                    F그룹행전표저장(i, 그룹번호, 연결객체, cmd전표)
                 End If
             Next
             Finally
-                If aaco IsNot Nothing Then aaco.Dispose()
+                If cmd전표 IsNot Nothing Then cmd전표.Dispose()
                 연결객체.Dispose()
             End Try
             For i = 0 To fpS.RowCount - 1

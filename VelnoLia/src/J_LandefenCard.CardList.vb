@@ -6,10 +6,10 @@ Partial Public Class J_LandefenCard
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' zkl and zkm hold the formatted start and end dates from dt1 and dt2 that F조회요청파일작성 writes into the
+    ''' c조회시작일 and c조회종료일 hold the formatted start and end dates from dt1 and dt2 that F조회요청파일작성 writes into the
     ''' query file.
     ''' </summary>
-    Private zkl, zkm As String
+    Private c조회시작일, c조회종료일 As String
 
     ''' <summary>
     ''' CheckedChanged fires both when the radio button becomes checked and when it becomes
@@ -41,8 +41,8 @@ Partial Public Class J_LandefenCard
             pn여신.Visible = False
             pn카드사.Visible = True
 
-            zke = New fp유틸(fp)
-            With zke
+            f그리드 = New fp유틸(fp)
+            With f그리드
                 ' Each row is {header, format, third setting}. Only 금액 and VAT get the
                 ' config.xxPICGUM format, giving ten columns in this order.
                 .spFIELD = {{"날짜", "", ""}, _
@@ -58,7 +58,7 @@ Partial Public Class J_LandefenCard
             End With
             ' fp정의 has to run after spFIELD is assigned, because it builds the columns from that
             ' array.
-            zke.fp정의(False, True)
+            f그리드.fp정의(False, True)
 
             F카드목록읽기()
             F열폭적용()
@@ -80,9 +80,9 @@ Partial Public Class J_LandefenCard
         Dim cb As System.Data.OleDb.OleDbCommandBuilder
         Dim cnt As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         Dim dt As DataTable
-        ' Only rows for the current zkj with xxValNeco '카드사' are returned, sorted by xxVALcard,
+        ' Only rows for the current n사업자번호키 with xxValNeco '카드사' are returned, sorted by xxVALcard,
         ' which sets the combo order.
-        Dim strQuery As String = "select * from t_neco WHERE  xxVAL='" & zkj & "' and xxValNeco='카드사' order by xxVALcard"
+        Dim strQuery As String = "select * from t_neco WHERE  xxVAL='" & n사업자번호키 & "' and xxValNeco='카드사' order by xxVALcard"
 
         da = New System.Data.OleDb.OleDbDataAdapter(strQuery, cnt)
         cb = New System.Data.OleDb.OleDbCommandBuilder(da)
@@ -112,7 +112,7 @@ Partial Public Class J_LandefenCard
         Dim cb As System.Data.OleDb.OleDbCommandBuilder
         Dim cnt As New System.Data.OleDb.OleDbConnection(config.ConnStr)
         Dim dt As DataTable
-        Dim strQuery As String = "select * from t_neco WHERE  xxVAL='" & zkj & "' and xxValNeco='카드사' AND xxCardCode='여신' order by xxVALcard"
+        Dim strQuery As String = "select * from t_neco WHERE  xxVAL='" & n사업자번호키 & "' and xxValNeco='카드사' AND xxCardCode='여신' order by xxVALcard"
 
         da = New System.Data.OleDb.OleDbDataAdapter(strQuery, cnt)
         cb = New System.Data.OleDb.OleDbCommandBuilder(da)
@@ -187,9 +187,9 @@ Partial Public Class J_LandefenCard
             Exit Sub
         End If
 
-        ' The connection string, zkj and config.xID are joined with ';' and then encrypted with
+        ' The connection string, n사업자번호키 and config.xID are joined with ';' and then encrypted with
         ' FEncry.F암호걸기 before being passed as the command line.
-        Dim args As String = config.ConnStr + ";" + zkj.ToString + ";" + config.xID
+        Dim args As String = config.ConnStr + ";" + n사업자번호키.ToString + ";" + config.xID
 
         Dim proc2 As Object = Process.Start(My.Application.Info.DirectoryPath + "\BIN\jonggun\funSetup.exe", FEncry.F암호걸기(args, False))
         ' Waiting for the tool to exit blocks the form, so F여신아이디표시 reads t_neco only after the tool
@@ -261,7 +261,7 @@ Partial Public Class J_LandefenCard
         Dim dt As DataTable
         Dim strQuery As String = ""
 
-        strQuery = "select * from t_neco WHERE  xxVAL='" & zkj & "' and xxValNeco='카드사' AND xxCardCode='CMS' ORDER BY xxVAL"
+        strQuery = "select * from t_neco WHERE  xxVAL='" & n사업자번호키 & "' and xxValNeco='카드사' AND xxCardCode='CMS' ORDER BY xxVAL"
         daN = New System.Data.OleDb.OleDbDataAdapter(strQuery, cnt)
         cbN = New System.Data.OleDb.OleDbCommandBuilder(daN)
         dt = New DataTable
@@ -272,8 +272,8 @@ Partial Public Class J_LandefenCard
 
         If dt.DefaultView.Count > 0 Then
             With dt.DefaultView.Item(0)
-                ' The account comes from zkk, not from the database row.
-                strAccount = zkk
+                ' The account comes from c사업자번호, not from the database row.
+                strAccount = c사업자번호
                 strID = NullToStr(.Item("xxID"))
                 ' A stored password is decrypted here; if it is empty, the dialog below asks for
                 ' one instead.
@@ -299,12 +299,12 @@ Partial Public Class J_LandefenCard
         End If
         J_config.알디스업데이트_체크("DYCOLLECT_34")
 
-        zkl = J_config.J_DTOC(dt1.Value, True, 0)
-        zkm = J_config.J_DTOC(dt2.Value, True, 0)
+        c조회시작일 = J_config.J_DTOC(dt1.Value, True, 0)
+        c조회종료일 = J_config.J_DTOC(dt2.Value, True, 0)
 
         ' The file is eight CRLF-terminated lines: "java", ID, password, account, start date, end
-        ' date, zkk again, and a closing ".".
-        strJunmun = "java" & vbCrLf + strID & vbCrLf + strPW & vbCrLf + strAccount & vbCrLf + zkl & vbCrLf + zkm & vbCrLf + zkk & vbCrLf + "." & vbCrLf
+        ' date, c사업자번호 again, and a closing ".".
+        strJunmun = "java" & vbCrLf + strID & vbCrLf + strPW & vbCrLf + strAccount & vbCrLf + c조회시작일 & vbCrLf + c조회종료일 & vbCrLf + c사업자번호 & vbCrLf + "." & vbCrLf
 
         Dim strFile As String = J_config.junmunFilePath
         Dim sw As StreamWriter

@@ -28,7 +28,7 @@ Partial Public Class J_LandefenCard
 		' J_History.
 		If aa = False Then
 			Dim f As New J_History
-			f.사업자번호Autokey = zkj
+			f.사업자번호Autokey = n사업자번호키
 			f.Show()
 		End If
 	End Sub

@@ -8,8 +8,8 @@ Partial Public Class J_LandefenCard
 
     Private Sub F그리드정의()
 
-        zke = New fp유틸(fp)
-        With zke
+        f그리드 = New fp유틸(fp)
+        With f그리드
             .spFIELD = New String(,) { _
                 {"매입일", "", ""}, _
                 {"가맹점번호", "", ""}, _
@@ -23,7 +23,7 @@ Partial Public Class J_LandefenCard
         End With
 
         '정의하기
-        zke.fp정의(False, True)
+        f그리드.fp정의(False, True)
 
         Dim xj As String = J_DTOC(dt1.Value, False, 0)
         Dim xk As String = J_DTOC(dt2.Value, False, 0)
@@ -52,7 +52,7 @@ Partial Public Class J_LandefenCard
         da = New OleDbDataAdapter(xl, zm)
         da.SelectCommand.Parameters.AddWithValue("@시작일", xj)
         da.SelectCommand.Parameters.AddWithValue("@종료일", xk)
-        da.SelectCommand.Parameters.AddWithValue("@카드번호", CStr(Me.zkj))
+        da.SelectCommand.Parameters.AddWithValue("@카드번호", CStr(Me.n사업자번호키))
 
         Dim dCB As OleDbCommandBuilder = New OleDbCommandBuilder(da)
 
@@ -79,29 +79,29 @@ Partial Public Class J_LandefenCard
                     xm1 = NullToStr(.Item("승인일시"))
                     xxdt1 = Date.Parse(xm1)
 
-                    fpS.Cells(j, zke.pos("매입일", True, True)).Value = xm & Chr(13) & YOIL(xxdt, False) & ")"
-                    fpS.Cells(j, zke.pos("승인일시", True, True)).Value = xm1 & Chr(13) & YOIL(xxdt1, False) & ")"
-                    fpS.Cells(j, zke.pos("가맹점번호", True, True)).Value = NullToStr(.Item("가맹점번호"))
-                    fpS.Cells(j, zke.pos("가맹점명", True, True)).Value = NullToStr(.Item("대표자"))
-                    fpS.Cells(j, zke.pos("금액", True, True)).Value = TRA(drVAL(NullToStr(.Item("금액")), True), , , 0, -1)
-                    fpS.Cells(j, zke.pos("승인번호", True, True)).Value = TRA(drVAL(NullToStr(.Item("승인번호")), True), , , 0, -1)
-                    fpS.Cells(j, zke.pos("거래구분", True, True)).Value = TRA(drVAL(NullToStr(.Item("거래구분")), True), , , 0, -1)
+                    fpS.Cells(j, f그리드.pos("매입일", True, True)).Value = xm & Chr(13) & YOIL(xxdt, False) & ")"
+                    fpS.Cells(j, f그리드.pos("승인일시", True, True)).Value = xm1 & Chr(13) & YOIL(xxdt1, False) & ")"
+                    fpS.Cells(j, f그리드.pos("가맹점번호", True, True)).Value = NullToStr(.Item("가맹점번호"))
+                    fpS.Cells(j, f그리드.pos("가맹점명", True, True)).Value = NullToStr(.Item("대표자"))
+                    fpS.Cells(j, f그리드.pos("금액", True, True)).Value = TRA(drVAL(NullToStr(.Item("금액")), True), , , 0, -1)
+                    fpS.Cells(j, f그리드.pos("승인번호", True, True)).Value = TRA(drVAL(NullToStr(.Item("승인번호")), True), , , 0, -1)
+                    fpS.Cells(j, f그리드.pos("거래구분", True, True)).Value = TRA(drVAL(NullToStr(.Item("거래구분")), True), , , 0, -1)
 
                     취소 = NullToStr(.Item("거래구분일"))
                     Dim xxdt2 As Date = Date.Parse(취소)
 
-                    fpS.Cells(j, zke.pos("거래구분일", True, True)).Value = 취소 & Chr(13) & YOIL(xxdt2, False) & ")"
-                    fpS.Cells(j, zke.pos("거래구분일시", True, True)).Value = NullToStr(.Item("거래구분시"))
+                    fpS.Cells(j, f그리드.pos("거래구분일", True, True)).Value = 취소 & Chr(13) & YOIL(xxdt2, False) & ")"
+                    fpS.Cells(j, f그리드.pos("거래구분일시", True, True)).Value = NullToStr(.Item("거래구분시"))
                     zt = NullToNum(.Item("금액"))
                     xo = xo + zt
                     건수 = 건수 + 1
                     If zt < 0 Then
-                        fpS.Cells(j, zke.pos("원금액", True, True)).ForeColor = Color.FromArgb(255, 0, 6)
+                        fpS.Cells(j, f그리드.pos("원금액", True, True)).ForeColor = Color.FromArgb(255, 0, 6)
                         zy = zy + Math.Abs(zt)
                         zu += 1
 
                     Else
-                        fpS.Cells(j, zke.pos("원금액", True, True)).ForeColor = Color.Black
+                        fpS.Cells(j, f그리드.pos("원금액", True, True)).ForeColor = Color.Black
                     End If
                 End With
             Next
@@ -138,7 +138,7 @@ Partial Public Class J_LandefenCard
 
         da = New OleDbDataAdapter(xl, zm)
         da.SelectCommand.Parameters.AddWithValue("@카드명", 카드명)
-        da.SelectCommand.Parameters.AddWithValue("@카드번호", CStr(Me.zkj))
+        da.SelectCommand.Parameters.AddWithValue("@카드번호", CStr(Me.n사업자번호키))
 
         Dim dCB As OleDbCommandBuilder = New OleDbCommandBuilder(da)
 
@@ -204,8 +204,8 @@ Partial Public Class J_LandefenCard
         알디스업데이트_체크(카드사정보)
 
 
-        zkl = J_DTOC(dt1.Value, True, 0)
-        zkm = J_DTOC(dt2.Value, True, 0)
+        c조회시작일 = J_DTOC(dt1.Value, True, 0)
+        c조회종료일 = J_DTOC(dt2.Value, True, 0)
 
         Dim strAmount As String
         strAmount = ""
@@ -216,9 +216,9 @@ Partial Public Class J_LandefenCard
                     별칭 & "|" & _
                     F비번 & "|" & _
                     PG명 & "|" & _
-                    zkl & "|" & _
-                    zkm & "|" & _
-                    zkk & "|" & _
+                    c조회시작일 & "|" & _
+                    c조회종료일 & "|" & _
+                    c사업자번호 & "|" & _
                     은행접속ID & "|" & _
                     외화송금은행
 

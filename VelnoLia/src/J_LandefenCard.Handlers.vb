@@ -24,7 +24,7 @@ Partial Public Class J_LandefenCard
             Dim adpt_1 As New OleDbDataAdapter
             Dim CBD_1 As OleDbCommandBuilder
             Dim cnn_1 As New OleDbConnection(config.ConnStr)
-            Dim sSql As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131414) + s010015 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131512) + s010015_to + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131530) + CStr(zkj) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131568) + s카드명 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131608)
+            Dim sSql As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131414) + s010015 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131512) + s010015_to + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131530) + CStr(n사업자번호키) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131568) + s카드명 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131608)
             adpt_1 = New OleDbDataAdapter(sSql, cnn_1)
             CBD_1 = New OleDbCommandBuilder(adpt_1)
             Dim DTb_1 As New DataTable
@@ -51,28 +51,28 @@ Partial Public Class J_LandefenCard
                     DTb_Row_1 = DTb_1.DefaultView(i1)
                     yymmdd = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131692)))
                     view_day = yymmdd.Substring(0, 4) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131710) + yymmdd.Substring(4, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131716) + yymmdd.Substring(6, 2)
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131722), True, True)).Value = view_day + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131734) + YOIL(Date.Parse(view_day), False) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131740)
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131722), True, True)).Value = view_day + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131734) + YOIL(Date.Parse(view_day), False) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131740)
                     hhmiss = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131746)))
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131764), True, True)).Value = hhmiss.Substring(0, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131776) + hhmiss.Substring(2, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131782) + hhmiss.Substring(4, 2)
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131788), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131800)))
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131764), True, True)).Value = hhmiss.Substring(0, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131776) + hhmiss.Substring(2, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131782) + hhmiss.Substring(4, 2)
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131788), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131800)))
                     autorization_no = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131820)))
                     autorization_no = autorization_no.Replace(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131836), "")
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131842), True, True)).Value = SUBS(autorization_no, 0, 3) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131862) + SUBS(autorization_no, 4, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131868) + SUBS(autorization_no, 6, 5)
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131874), True, True)).Value = TRA(drVAL(NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131886))), True), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131902), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131936), 0, -1)
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131942), True, True)).Value = TRA(drVAL(NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131952))), True), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131962), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131996), 0, -1)
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132002), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132014)))
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132030), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132042)))
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132058), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132070)))
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131842), True, True)).Value = SUBS(autorization_no, 0, 3) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131862) + SUBS(autorization_no, 4, 2) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131868) + SUBS(autorization_no, 6, 5)
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131874), True, True)).Value = TRA(drVAL(NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131886))), True), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131902), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131936), 0, -1)
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131942), True, True)).Value = TRA(drVAL(NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131952))), True), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131962), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2131996), 0, -1)
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132002), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132014)))
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132030), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132042)))
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132058), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132070)))
                     건수 = 건수 + 1
                     amt = NullToNum(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132092)))
-                    fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132108), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132116)))
+                    fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132108), True, True)).Value = NullToStr(DTb_Row_1(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132116)))
 
-                    If fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132132), True, True)).Value = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132140) Then
-                        fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132148), True, True)).ForeColor = System.Drawing.Color.FromArgb(&HFF, &H0, &H6)
+                    If fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132132), True, True)).Value = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132140) Then
+                        fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132148), True, True)).ForeColor = System.Drawing.Color.FromArgb(&HFF, &H0, &H6)
                         tot_cancel_Amount += amt
                         tot_cancel_count += 1
                     Else
-                        fpS.Cells(i1, zke.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132156), True, True)).ForeColor = Color.Black
+                        fpS.Cells(i1, f그리드.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132156), True, True)).ForeColor = Color.Black
                         tot_Amount += amt
                     End If
                 Next i1
@@ -112,18 +112,18 @@ Partial Public Class J_LandefenCard
         칼럼배열 += drSTR(Me.Width, 4)
         칼럼배열 += drSTR(Me.Top, 5)
         칼럼배열 += drSTR(Me.Left, 5)
-        zkc = 칼럼배열
+        c폼배치 = 칼럼배열
 
         칼럼배열 = ""
         For i = 0 To fpS.Columns.Count - 1
             칼럼배열 += drSTR(fpS.Columns(i).Width, 3)
         Next
         If rb여신.Checked = True Then
-            zjp = 칼럼배열
-            zjq = zkc + zjp
+            c여신열폭 = 칼럼배열
+            c여신저장배치 = c폼배치 + c여신열폭
         Else
-            zjv = 칼럼배열
-            zjw = zkc + zjv
+            c카드사열폭 = 칼럼배열
+            c카드사저장배치 = c폼배치 + c카드사열폭
         End If
 
         System.Windows.Forms.MessageBox.Show(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132402), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132434))
@@ -190,9 +190,9 @@ Partial Public Class J_LandefenCard
     Private Sub btDB검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDB검색.Click
         F작업중표시(True)
         If rb여신.Checked = True Then
-            zlv()
+            F여신내역조회()
         Else
-            zlw()
+            F카드사내역조회()
         End If
         F작업중표시(False)
     End Sub
@@ -210,8 +210,8 @@ Partial Public Class J_LandefenCard
             If frm회사선택.send사업자번호Autokey = 1 Then
                 F회사정보읽기()
             Else
-                zkj = frm회사선택.send사업자번호Autokey
-                zkk = frm회사선택.send사업자번호
+                n사업자번호키 = frm회사선택.send사업자번호Autokey
+                c사업자번호 = frm회사선택.send사업자번호
                 lb회사정보.Text = frm회사선택.send상호 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2132518) + frm회사선택.send사업자번호
             End If
             F카드목록읽기()

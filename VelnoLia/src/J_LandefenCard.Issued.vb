@@ -40,7 +40,7 @@ Partial Public Class J_LandefenCard
             ' box and the history text.
             Dim ErrMsg As String = Replace(ds.Tables(0).Rows(0).Item("ERRORMSG").ToString, vbCrLf, "  ", 1)
             MsgBox(ErrMsg)
-            J_config.히스토리저장(zkk, zkj, 32, 1, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text & " 알디스카드 오류 : " & ErrMsg, J_config.J_DateFormat(zkl), J_config.J_DateFormat(zkm))
+            J_config.히스토리저장(c사업자번호, n사업자번호키, 32, 1, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text & " 알디스카드 오류 : " & ErrMsg, J_config.J_DateFormat(c조회시작일), J_config.J_DateFormat(c조회종료일))
             J_config.isErrorExist = True
             Exit Sub
         End If
@@ -50,7 +50,7 @@ Partial Public Class J_LandefenCard
         If Not ds.Tables.Contains("T_RESULT_AD") Then
             J_config.isErrorExist = True
             MsgBox("결과 파일 중 알디스 카드 결과파일이 존재하지 않습니다. 관리자에게 문의 후 처리 하여 주십시요.")
-            J_config.히스토리저장(zkk, zkj, 32, 0, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text & "조제 정보에 정보가 존재하지 않습니다.", J_config.J_DateFormat(zkl), J_config.J_DateFormat(zkm))
+            J_config.히스토리저장(c사업자번호, n사업자번호키, 32, 0, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text & "조제 정보에 정보가 존재하지 않습니다.", J_config.J_DateFormat(c조회시작일), J_config.J_DateFormat(c조회종료일))
             J_config.isErrorExist = True
             Exit Sub
         End If
@@ -114,7 +114,7 @@ Partial Public Class J_LandefenCard
             sql = "SET NOCOUNT ON "
             ' A card is skipped when a row with the same customer name, sid and tool name already
             ' exists, so rerunning the same file adds no duplicate card.
-            sql = sql & "IF NOT EXISTS (SELECT * FROM 알디스카드 WHERE 고객명 = " & AddSqlParam(prms, Cname) & " AND sid = " & AddSqlParam(prms, sid) & " AND 도구명 = " & AddSqlParam(prms, zkj) & ")"
+            sql = sql & "IF NOT EXISTS (SELECT * FROM 알디스카드 WHERE 고객명 = " & AddSqlParam(prms, Cname) & " AND sid = " & AddSqlParam(prms, sid) & " AND 도구명 = " & AddSqlParam(prms, n사업자번호키) & ")"
             sql = sql & " BEGIN INSERT INTO 알디스카드("
             sql = sql & "도구명, "
             sql = sql & "회원명, 회원번호, 병원명, 병원코드, 병원전화번호, 의사명, 병원주소, "
@@ -122,7 +122,7 @@ Partial Public Class J_LandefenCard
             sql = sql & "보증기간, 발급매수, 제품명, 제품코드, 시술부위, 비고, sid, "
             sql = sql & "카드번호, 보증만료일, 로트번호, 치아번호, 픽스쳐, 어버트, 내용알디스, 등록일시"
             sql = sql & ") VALUES ("
-            sql = sql & "" & AddSqlParam(prms, zkj) & ""
+            sql = sql & "" & AddSqlParam(prms, n사업자번호키) & ""
             sql = sql & "," & AddSqlParam(prms, ds.Tables(1).Rows(i).Item("회원명"))
             sql = sql & "," & AddSqlParam(prms, ds.Tables(1).Rows(i).Item("회원번호"))
             sql = sql & "," & AddSqlParam(prms, ds.Tables(1).Rows(i).Item("병원명"))
@@ -165,7 +165,7 @@ Partial Public Class J_LandefenCard
             sql = sql & " SELECT COUNT(*)"
             ' The count covers every card for this sid and tool whose treatment date lies in the
             ' run's date range, not just the row just inserted.
-            sql = sql & " FROM 알디스카드 WHERE sid = " & AddSqlParam(prms, sid) & " AND 도구명 = " & AddSqlParam(prms, zkj) & " AND 시술일자 BETWEEN " & AddSqlParam(prms, zkl) & " AND " & AddSqlParam(prms, zkm) & ""
+            sql = sql & " FROM 알디스카드 WHERE sid = " & AddSqlParam(prms, sid) & " AND 도구명 = " & AddSqlParam(prms, n사업자번호키) & " AND 시술일자 BETWEEN " & AddSqlParam(prms, c조회시작일) & " AND " & AddSqlParam(prms, c조회종료일) & ""
             sql = sql & " SET NOCOUNT OFF"
 
 
@@ -189,7 +189,7 @@ Partial Public Class J_LandefenCard
                 Dim sMsg As String = "insert 실패 : " & sModule.ToString & vbCrLf & ex.ToString
                 MsgBox(sMsg.ToString)
                 ' The failure is logged, and the loop goes on with the next row.
-                J_config.히스토리저장(zkk, zkj, 32, 1, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text & " 알디스카드 오류 : " & sMsg, J_config.J_DateFormat(zkl), J_config.J_DateFormat(zkm))
+                J_config.히스토리저장(c사업자번호, n사업자번호키, 32, 1, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text & " 알디스카드 오류 : " & sMsg, J_config.J_DateFormat(c조회시작일), J_config.J_DateFormat(c조회종료일))
 
 
             End Try
@@ -207,7 +207,7 @@ Partial Public Class J_LandefenCard
         For Each FilePath As String In Directory.GetFiles(J_config.landefenFolderPath, "html_tabletext_old_*.xml", SearchOption.TopDirectoryOnly)
             File.Delete(FilePath) '파일 삭제 
         Next
-        J_config.히스토리저장(zkk, zkj, 32, 0, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text + "알디스카드" & cnt2.ToString & "개 SMS 발송 완료", J_config.J_DateFormat(zkl), J_config.J_DateFormat(zkm))
+        J_config.히스토리저장(c사업자번호, n사업자번호키, 32, 0, config.xID & "님이(" & System.Net.Dns.GetHostName, cb카드명.Text + "알디스카드" & cnt2.ToString & "개 SMS 발송 완료", J_config.J_DateFormat(c조회시작일), J_config.J_DateFormat(c조회종료일))
 
 
         Exit Sub

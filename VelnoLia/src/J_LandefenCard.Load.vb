@@ -12,37 +12,37 @@ Partial Public Class J_LandefenCard
     Private zjl As String
     Private zjm As String
     ''' <summary>
-    ''' These fields hold per-view layout state. zjn and zjt keep what was read at startup, and zjq
-    ''' and zjw hold the values written back on close. zjm and zjs name the settings that cfgRead
+    ''' These fields hold per-view layout state. c여신읽은배치 and c카드사읽은배치 keep what was read at startup, and c여신저장배치
+    ''' and c카드사저장배치 hold the values written back on close. zjm and zjs name the settings that cfgRead
     ''' and cfg use for each view.
     ''' </summary>
-    Private zjn As String
-    Private zjo As String
-    Private zjp As String
-    Private zjq As String
+    Private c여신읽은배치 As String
+    Private c열폭배열 As String
+    Private c여신열폭 As String
+    Private c여신저장배치 As String
     Private zjr As String
     Private zjs As String
-    Private zjt As String
-    Private zjv As String
-    Private zjw As String
+    Private c카드사읽은배치 As String
+    Private c카드사열폭 As String
+    Private c카드사저장배치 As String
     Private zjx As String
     Private zjy As String
-    Private zjz As String
-    Private zkb As String
-    Private zkc As String
-    Private zke As fp유틸
+    Private c읽은카드사보기 As String
+    Private c저장카드사보기 As String
+    Private c폼배치 As String
+    Private f그리드 As fp유틸
     Private zkg As String
     Private zkh As String
     ''' <summary>
-    ''' zki stays False until the startup routine finishes, so CheckedChanged events raised during
+    ''' is로드완료 stays False until the startup routine finishes, so CheckedChanged events raised during
     ''' setup do not rebuild the grid definition in rb여신_CheckedChanged.
     ''' </summary>
-    Private zki As Boolean
+    Private is로드완료 As Boolean
     ''' <summary>
-    ''' zkj is set to 1 by F회사정보읽기 and later passed to the helper program that btn카드등록_Click starts.
+    ''' n사업자번호키 is set to 1 by F회사정보읽기 and later passed to the helper program that btn카드등록_Click starts.
     ''' </summary>
-    Private zkj As Integer
-    Private zkk As String
+    Private n사업자번호키 As Integer
+    Private c사업자번호 As String
     ''' <summary>
     ''' True when the form runs in the program, False in the designer.
     ''' </summary>
@@ -68,19 +68,19 @@ Partial Public Class J_LandefenCard
     Private Sub J_LandefenCard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Not zz_Running Then Exit Sub
         WindowState = FormWindowState.Normal
-        If zjn <> zjq And zjq <> "" Then cfg(zjm, zjq)
-        If zjt <> zjw And zjw <> "" Then cfg(zjs, zjw)
+        If c여신읽은배치 <> c여신저장배치 And c여신저장배치 <> "" Then cfg(zjm, c여신저장배치)
+        If c카드사읽은배치 <> c카드사저장배치 And c카드사저장배치 <> "" Then cfg(zjs, c카드사저장배치)
         ' A checked rb여신 saves "N" and otherwise "Y", matching F화면배치적용, where "Y" checks rb카드사.
-        If rb여신.Checked Then zkb = "N" Else zkb = "Y"
-        If zjz <> zkb Then cfg(zjy, zkb)
+        If rb여신.Checked Then c저장카드사보기 = "N" Else c저장카드사보기 = "Y"
+        If c읽은카드사보기 <> c저장카드사보기 Then cfg(zjy, c저장카드사보기)
     End Sub
     Private Sub J_LandefenCard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If zz_Running Then
-            zke = New fp유틸(fp)
+            f그리드 = New fp유틸(fp)
             ' Nine columns are defined, and the three amount columns use the xxPICGUM format. The
             ' order here fixes each column's index, which F화면배치적용 and F열폭적용 use to pick its 3-character
             ' width from the layout string.
-            zke.spFIELD = New String(,) { _
+            f그리드.spFIELD = New String(,) { _
                 {"거래일자", "", ""}, _
                 {"거래시간", "", ""}, _
                 {"통화코드", "", ""}, _
@@ -90,7 +90,7 @@ Partial Public Class J_LandefenCard
                 {"거래잔액", xxPICGUM, ""}, _
                 {"상호", "", ""}, _
                 {"이용카드번호", "", ""}}
-            zke.fp정의(False, True)
+            f그리드.fp정의(False, True)
             fpS.Rows.Default.Resizable = False
             fpS.DefaultStyle.Locked = True
             fpS.DefaultStyle.CellType = TxtCell
@@ -104,19 +104,19 @@ Partial Public Class J_LandefenCard
             lb조회일시.Text = "" : lb안내.Text = "" : lb건수.Text = "" : lb합계.Text = "" : lb취소합계.Text = "" : lb취소건수.Text = ""
             lb카드내역안내.Visible = True
             lb카드내역안내.Text = "계좌거래내역 조회 후 내역이 사용하시는 통장내역과 다를경우 '컬럼순서 재조정' 버튼을 누르시면 컬럼을 재조정 할 수 있습니다."
-            ' Checking rb여신 can raise rb여신_CheckedChanged. Because zki is still False, rb여신_CheckedChanged only resets labels,
+            ' Checking rb여신 can raise rb여신_CheckedChanged. Because is로드완료 is still False, rb여신_CheckedChanged only resets labels,
             ' panels and widths and does not redefine the grid.
             rb여신.Checked = True
             Button1.Text = "컬럼순서 재조정"
             cb일자기준.SelectedIndex = 0
             pn여신.Location = New Point(115, 60)
             ' F회사정보읽기 must run first so company data is loaded before F화면배치적용 applies the saved layout.
-            ' zki becomes True only after F카드목록읽기 and F여신아이디표시, and F작업중표시(False) then hides pb시디.
+            ' is로드완료 becomes True only after F카드목록읽기 and F여신아이디표시, and F작업중표시(False) then hides pb시디.
             F회사정보읽기() '업체 코드 및 업체 아이디 가져오기
             F화면배치적용()
             F카드목록읽기()
             F여신아이디표시()
-            zki = True
+            is로드완료 = True
             F작업중표시(False)
         End If
     End Sub
@@ -131,40 +131,40 @@ Partial Public Class J_LandefenCard
             Dim j As Integer
             Dim k As String
             Dim v As String
-            zjz = cfgRead(zjy, zjx, "")
-            If zjz = "Y" Then rb카드사.Checked = True Else rb여신.Checked = True
+            c읽은카드사보기 = cfgRead(zjy, zjx, "")
+            If c읽은카드사보기 = "Y" Then rb카드사.Checked = True Else rb여신.Checked = True
             If rb여신.Checked Then
-                zjn = cfgRead(zjm, zjl, "")
-                If zjn.Trim = "" Then zjn = zjl
+                c여신읽은배치 = cfgRead(zjm, zjl, "")
+                If c여신읽은배치.Trim = "" Then c여신읽은배치 = zjl
                 ' The four form numbers are passed to F폼조정_독립 in the order 9–13, 14–18, 5–8, 1–4.
-                F폼조정_독립(Me, drVAL(SUBS(zjn, 9, 5), True), drVAL(SUBS(zjn, 14, 5), True), drVAL(SUBS(zjn, 5, 4), True), drVAL(SUBS(zjn, 1, 4), True), False)
-                zjo = SUBS(zjn, 19, 10000000)
-                If zjo.Trim.Length = 0 Then zjo = SUBS(zjl, 19, 10000000)
+                F폼조정_독립(Me, drVAL(SUBS(c여신읽은배치, 9, 5), True), drVAL(SUBS(c여신읽은배치, 14, 5), True), drVAL(SUBS(c여신읽은배치, 5, 4), True), drVAL(SUBS(c여신읽은배치, 1, 4), True), False)
+                c열폭배열 = SUBS(c여신읽은배치, 19, 10000000)
+                If c열폭배열.Trim.Length = 0 Then c열폭배열 = SUBS(zjl, 19, 10000000)
                 For i = 0 To fpS.Columns.Count - 1
                     ' Column i reads positions i*3+1 to i*3+3. For example, column 2 reads
                     ' positions 7–9: "085" gives a width of 85, while any value of 0 or less falls
                     ' back to 30.
-                    j = drVAL(SUBS(zjo, (i * 3) + 1, 3), True)
+                    j = drVAL(SUBS(c열폭배열, (i * 3) + 1, 3), True)
                     fpS.Columns(i).Width = IIf(j <= 0, 30, j)
                 Next
-                k = SUBS(zjo, (fpS.Columns.Count * 3) + 1, 10000000)
+                k = SUBS(c열폭배열, (fpS.Columns.Count * 3) + 1, 10000000)
             Else
-                zjt = cfgRead(zjs, zjr, "")
-                If zjt.Trim = "" Then zjt = zjr
-                F폼조정_독립(Me, drVAL(SUBS(zjt, 9, 5), True), drVAL(SUBS(zjt, 14, 5), True), drVAL(SUBS(zjt, 5, 4), True), drVAL(SUBS(zjt, 1, 4), True), False)
-                zjo = SUBS(zjt, 19, 10000000)
-                If zjo.Trim.Length = 0 Then zjo = SUBS(zjr, 19, 10000000)
+                c카드사읽은배치 = cfgRead(zjs, zjr, "")
+                If c카드사읽은배치.Trim = "" Then c카드사읽은배치 = zjr
+                F폼조정_독립(Me, drVAL(SUBS(c카드사읽은배치, 9, 5), True), drVAL(SUBS(c카드사읽은배치, 14, 5), True), drVAL(SUBS(c카드사읽은배치, 5, 4), True), drVAL(SUBS(c카드사읽은배치, 1, 4), True), False)
+                c열폭배열 = SUBS(c카드사읽은배치, 19, 10000000)
+                If c열폭배열.Trim.Length = 0 Then c열폭배열 = SUBS(zjr, 19, 10000000)
                 For i = 0 To fpS.Columns.Count - 1
-                    j = drVAL(SUBS(zjo, (i * 3) + 1, 3), True)
+                    j = drVAL(SUBS(c열폭배열, (i * 3) + 1, 3), True)
                     fpS.Columns(i).Width = IIf(j <= 0, 30, j)
                 Next
-                v = SUBS(zjo, (fpS.Columns.Count * 3) + 1, 10000000)
+                v = SUBS(c열폭배열, (fpS.Columns.Count * 3) + 1, 10000000)
             End If
         End If
     End Sub
     ''' <summary>
     ''' On a view switch, only the column widths are reapplied, not the form geometry. A non-empty
-    ''' zjp (or zjv) prefixed by zkc takes precedence over the saved setting, which in turn takes
+    ''' c여신열폭 (or c카드사열폭) prefixed by c폼배치 takes precedence over the saved setting, which in turn takes
     ''' precedence over the default.
     ''' </summary>
     Private Sub F열폭적용()
@@ -174,35 +174,35 @@ Partial Public Class J_LandefenCard
             Dim k As String
             Dim v As String
             If rb여신.Checked Then
-                If zjp <> "" Then
-                    ' Adding the zkc prefix gives k the same offsets as a stored layout, so the
+                If c여신열폭 <> "" Then
+                    ' Adding the c폼배치 prefix gives k the same offsets as a stored layout, so the
                     ' widths are still read from position 19.
-                    k = zkc & zjp
+                    k = c폼배치 & c여신열폭
                 Else
                     k = cfgRead(zjm, zjl, "")
                 End If
                 If k.Trim = "" Then k = zjl
-                zjo = SUBS(k, 19, 10000000)
-                If zjo.Trim.Length = 0 Then zjo = SUBS(zjl, 19, 10000000)
+                c열폭배열 = SUBS(k, 19, 10000000)
+                If c열폭배열.Trim.Length = 0 Then c열폭배열 = SUBS(zjl, 19, 10000000)
                 For i = 0 To fpS.Columns.Count - 1
-                    j = drVAL(SUBS(zjo, (i * 3) + 1, 3), True)
+                    j = drVAL(SUBS(c열폭배열, (i * 3) + 1, 3), True)
                     fpS.Columns(i).Width = IIf(j <= 0, 30, j)
                 Next
-                v = SUBS(zjo, (fpS.Columns.Count * 3) + 1, 10000000)
+                v = SUBS(c열폭배열, (fpS.Columns.Count * 3) + 1, 10000000)
             Else
-                If zjv <> "" Then
-                    k = zkc & zjv
+                If c카드사열폭 <> "" Then
+                    k = c폼배치 & c카드사열폭
                 Else
                     k = cfgRead(zjs, zjr, "")
                 End If
                 If k.Trim = "" Then k = zjr
-                zjo = SUBS(k, 19, 10000000)
-                If zjo.Trim.Length = 0 Then zjo = SUBS(zjr, 19, 10000000)
+                c열폭배열 = SUBS(k, 19, 10000000)
+                If c열폭배열.Trim.Length = 0 Then c열폭배열 = SUBS(zjr, 19, 10000000)
                 For i = 0 To fpS.Columns.Count - 1
-                    j = drVAL(SUBS(zjo, (i * 3) + 1, 3), True)
+                    j = drVAL(SUBS(c열폭배열, (i * 3) + 1, 3), True)
                     fpS.Columns(i).Width = IIf(j <= 0, 30, j)
                 Next
-                v = SUBS(zjo, (fpS.Columns.Count * 3) + 1, 10000000)
+                v = SUBS(c열폭배열, (fpS.Columns.Count * 3) + 1, 10000000)
             End If
         End If
     End Sub
@@ -241,10 +241,10 @@ Partial Public Class J_LandefenCard
                     If NullToStr(k("PROGRAMCODE")) = "JUUfull" Then
                         compId = NullToStr(k("PROGRAMID"))
                     ElseIf NullToStr(k("PROGRAMCODE")) = "/enticket" Then
-                        zkk = NullToStr(k("PROGRAMID"))
-                        ' Slashes are stripped before zkk is used in the M_Company lookup and in
+                        c사업자번호 = NullToStr(k("PROGRAMID"))
+                        ' Slashes are stripped before c사업자번호 is used in the M_Company lookup and in
                         ' lb회사정보.
-                        zkk = zkk.Replace("/", "")
+                        c사업자번호 = c사업자번호.Replace("/", "")
                     ElseIf NullToStr(k("PROGRAMCODE")) = "closeSignal" Then
                         signalId = NullToStr(k("PROGRAMID"))
                     End If
@@ -254,9 +254,9 @@ Partial Public Class J_LandefenCard
 
             ssql = "SELECT * FROM M_Company WHERE COMPNAME = ?"
             adapter = New OleDbDataAdapter(ssql, conPackage)
-            ' OLE DB binds "?" placeholders by position. If(zkk, "") keeps the parameter from
+            ' OLE DB binds "?" placeholders by position. If(c사업자번호, "") keeps the parameter from
             ' carrying Nothing.
-            adapter.SelectCommand.Parameters.AddWithValue("?", If(zkk, ""))
+            adapter.SelectCommand.Parameters.AddWithValue("?", If(c사업자번호, ""))
             builder = New OleDbCommandBuilder(adapter)
             tbl = New DataTable
             adapter.Fill(tbl)
@@ -272,18 +272,18 @@ Partial Public Class J_LandefenCard
                "INSERT INTO [M_Company]" & _
                "([COMPID], [COMPNAME], [CAT_ETC])" & _
                "VALUES (?, ?, ?)"
-                ' The parameter order must follow the column list: compId goes to COMPID, zkk to
+                ' The parameter order must follow the column list: compId goes to COMPID, c사업자번호 to
                 ' COMPNAME and signalId to CAT_ETC.
                 cmd.Parameters.AddWithValue("?", compId)
-                cmd.Parameters.AddWithValue("?", If(zkk, ""))
+                cmd.Parameters.AddWithValue("?", If(c사업자번호, ""))
                 cmd.Parameters.AddWithValue("?", If(signalId, ""))
                 cmd.ExecuteNonQuery()
                 conPackage.Close()
             End If
 
-            zkj = 1
-            ' The label shows compId followed by three dash-separated pieces of zkk.
-            lb회사정보.Text = compId & "  " & SUBS(zkk, 1, 3) & "-" & SUBS(zkk, 4, 2) & "-" & SUBS(zkk, 6, 5)
+            n사업자번호키 = 1
+            ' The label shows compId followed by three dash-separated pieces of c사업자번호.
+            lb회사정보.Text = compId & "  " & SUBS(c사업자번호, 1, 3) & "-" & SUBS(c사업자번호, 4, 2) & "-" & SUBS(c사업자번호, 6, 5)
         End If
 
     End Sub
@@ -334,9 +334,9 @@ Partial Public Class J_LandefenCard
                 Exit Sub
             End If
 
-            ' The connection string, zkj and xID are joined with semicolons and encrypted by
+            ' The connection string, n사업자번호키 and xID are joined with semicolons and encrypted by
             ' FEncry.F암호걸기 before being passed on the command line.
-            Dim launchArgs As String = ConnStr & ";" & zkj.ToString & ";" & xID
+            Dim launchArgs As String = ConnStr & ";" & n사업자번호키.ToString & ";" & xID
             Dim launched As Object
             launched = Process.Start(My.Application.Info.DirectoryPath & "\" & exePath, FEncry.F암호걸기(launchArgs, False))
             ' WaitForExit blocks this form until the helper ends, and only then does F카드목록읽기 run.
@@ -375,9 +375,9 @@ Partial Public Class J_LandefenCard
                 pn여신.Visible = True
                 pn카드사.Visible = False
                 ' The grid columns are redefined only after startup has finished.
-                If zki Then
-                    zke = New fp유틸(fp)
-                    zke.spFIELD = New String(,) { _
+                If is로드완료 Then
+                    f그리드 = New fp유틸(fp)
+                    f그리드.spFIELD = New String(,) { _
                         {"거래일자", "", ""}, _
                         {"거래시간", "", ""}, _
                         {"통화코드", "", ""}, _
@@ -387,7 +387,7 @@ Partial Public Class J_LandefenCard
                         {"거래잔액", xxPICGUM, ""}, _
                         {"상호", "", ""}, _
                         {"이용카드번호", "", ""}}
-                    zke.fp정의(False, True)
+                    f그리드.fp정의(False, True)
                 End If
                 ' The rows are cleared before F여신아이디표시 and F열폭적용 reapply the view's widths.
                 fpS.RowCount = 0

@@ -17,7 +17,7 @@ Partial Public Class J_LandefenCard
             Dim strMsg As String
             strMsg = Replace(dsData.Tables(0).Rows(0).Item("result").ToString, "\lgu", vbCrLf)
             MsgBox(strMsg)
-            J_config.히스토리저장(zkk, zkj, 31, 1, config.xID & " / " & System.Net.Dns.GetHostName(), "여신아이디 : " & lb여신아이디.Text & "/ " & strMsg, J_config.J_DateFormat(zkl), J_config.J_DateFormat(zkm))
+            J_config.히스토리저장(c사업자번호, n사업자번호키, 31, 1, config.xID & " / " & System.Net.Dns.GetHostName(), "여신아이디 : " & lb여신아이디.Text & "/ " & strMsg, J_config.J_DateFormat(c조회시작일), J_config.J_DateFormat(c조회종료일))
             J_config.isErrorExist = True
             Exit Sub
         End If
@@ -25,7 +25,7 @@ Partial Public Class J_LandefenCard
         If dsData.Tables.Contains("INPUT_DATA") = False Then
             J_config.isErrorExist = True
             MsgBox("데이타 없음")
-            J_config.히스토리저장(zkk, zkj, 31, 0, config.xID & " / " & System.Net.Dns.GetHostName(), "여신아이디 : " & lb여신아이디.Text & "/ 데이타 없음", J_config.J_DateFormat(zkl), J_config.J_DateFormat(zkm))
+            J_config.히스토리저장(c사업자번호, n사업자번호키, 31, 0, config.xID & " / " & System.Net.Dns.GetHostName(), "여신아이디 : " & lb여신아이디.Text & "/ 데이타 없음", J_config.J_DateFormat(c조회시작일), J_config.J_DateFormat(c조회종료일))
             J_config.isErrorExist = True
             Exit Sub
         End If
@@ -98,7 +98,7 @@ Partial Public Class J_LandefenCard
                 If applyDate <> "" Then
 
                     strSQL = "if not exists (select sid from tm_YD_LandefenWork with(nolock)"
-                    strSQL += " where applyDate = N'" & Replace(applyDate, "'", "''") & "' and RELATION_ID = " & zkj & ")"
+                    strSQL += " where applyDate = N'" & Replace(applyDate, "'", "''") & "' and RELATION_ID = " & n사업자번호키 & ")"
                     strSQL += " begin"
                     strSQL += " insert into tm_YD_LandefenWork ("
                     strSQL += " RELATION_ID, applyDate, applyCnt, bd_mgt_sn,"
@@ -106,7 +106,7 @@ Partial Public Class J_LandefenCard
                     strSQL += " buld_main_no, buld_slno, Reserved_field_1, Reserved_field_2,"
                     strSQL += " sig_bjd_cd, sig_buld_nm, Reserved_field_10, pvdr_id, reg_date)"
                     strSQL += " values ("
-                    strSQL += "" & zkj & ""
+                    strSQL += "" & n사업자번호키 & ""
                     strSQL += ", N'" & Replace(dsData.Tables(2).Rows(i2).Item("적용도로명주소").ToString, "'", "''") & ""
                     strSQL += "', N'" & Replace(dsData.Tables(2).Rows(i2).Item("applyCnt").ToString, "'", "''") & "'"
                     strSQL += ", N'" & Replace(dsData.Tables(2).Rows(i2).Item("bd_mgt_sn").ToString, "'", "''") & "'"
@@ -147,7 +147,7 @@ Partial Public Class J_LandefenCard
                         If tmpName = aApplyDate(j) Then
 
                             strSQL = "if not exists (select sid from tm_YD_LandefenWork with(nolock)"
-                            strSQL += " where applyDate = N'" & Replace(tmpName, "'", "''") & "' and RELATION_ID = " & zkj & " and"
+                            strSQL += " where applyDate = N'" & Replace(tmpName, "'", "''") & "' and RELATION_ID = " & n사업자번호키 & " and"
                             strSQL += " applyCnt = " & aApplyCnt(j) & ")"
                             strSQL += " begin"
                             strSQL += " insert into tm_YD_LandefenWork (RELATION_ID, applyDate, applyCnt, bd_mgt_sn,"
@@ -155,7 +155,7 @@ Partial Public Class J_LandefenCard
                             strSQL += " buld_main_no, buld_slno, Reserved_field_1, Reserved_field_2,"
                             strSQL += " sig_bjd_cd, sig_buld_nm, Reserved_field_10, pvdr_id, reg_date)"
                             strSQL += " values ("
-                            strSQL += "" & zkj & ""
+                            strSQL += "" & n사업자번호키 & ""
                             strSQL += ", N'" & Replace(tmpName, "'", "''") & ""
                             strSQL += "', N'" & aApplyCnt(j) & "'"
                             strSQL += ", N'" & Replace(dsData.Tables(2).Rows(i2).Item("bd_mgt_sn").ToString, "'", "''") & "'"
@@ -204,7 +204,7 @@ Partial Public Class J_LandefenCard
         Next
 
 
-        J_config.히스토리저장(zkk, zkj, 31, 0, config.xID & " / " & System.Net.Dns.GetHostName(), "여신아이디 : " & lb여신아이디.Text & "/ 총 " & recordCnt.ToString & "건 추가 완료", J_config.J_DateFormat(zkl), J_config.J_DateFormat(zkm))
+        J_config.히스토리저장(c사업자번호, n사업자번호키, 31, 0, config.xID & " / " & System.Net.Dns.GetHostName(), "여신아이디 : " & lb여신아이디.Text & "/ 총 " & recordCnt.ToString & "건 추가 완료", J_config.J_DateFormat(c조회시작일), J_config.J_DateFormat(c조회종료일))
 
         '올디스변경내역에 추가
 

@@ -6,7 +6,7 @@ Partial Public Class J_LandefenCard
     ''' record, then writes the total and cancelled sums and counts to the labels before calling
     ''' F진행바초기화.
     ''' </summary>
-    Private Sub zlv()
+    Private Sub F여신내역조회()
         Dim totalSum As Decimal
         Dim totalCount As Decimal
         Dim cancelCount As Decimal
@@ -36,7 +36,7 @@ Partial Public Class J_LandefenCard
         searchZA_Title = searchZA_Title.Replace("'", "''")
 
         ' This fragment opens by closing the ZA_TYPE pattern that WORKQUERY2 leaves open after
-        ' zkj, so the two strings form valid SQL only when joined in this order.
+        ' n사업자번호키, so the two strings form valid SQL only when joined in this order.
         WORKQUERY1 = "%' and ZA_Title like '%" & searchZA_Title & _
                      "%' "
 
@@ -48,7 +48,7 @@ Partial Public Class J_LandefenCard
                      " where " & searchZA_drOrdClass & _
                      " between '" & strFrom & _
                      "' and '" & strTo & _
-                     "'      and ZA_TYPE Like '%" & Me.zkj & _
+                     "'      and ZA_TYPE Like '%" & Me.n사업자번호키 & _
                      WORKQUERY1 & _
                      ")b  order by " & searchZA_drOrdClass & _
                      " desc"
@@ -88,24 +88,24 @@ Partial Public Class J_LandefenCard
 
                     ' util.YOIL's result for the parsed date is added in parentheses after the
                     ' date text.
-                    Me.fpS.Cells(i, Me.zke.pos("수령일", True, True)).Value = tempYMD & "(" & util.YOIL(tempDT, False) & ")"
-                    Me.fpS.Cells(i, Me.zke.pos("취소일", True, True)).Value = DrCanYMD & "(" & util.YOIL(DrCanDT, False) & ")"
-                    Me.fpS.Cells(i, Me.zke.pos("접수번호", True, True)).Value = util.NullToStr(.Item("ZA_drOrdRsv"))
-                    Me.fpS.Cells(i, Me.zke.pos("성함", True, True)).Value = util.NullToStr(.Item("ZA_Title"))
-                    Me.fpS.Cells(i, Me.zke.pos("금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("만족도반영금액")), True), "만족도", "Y", 0, -1)
-                    Me.fpS.Cells(i, Me.zke.pos("취소금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("만족도반영취소금액")), True), "만족도", "Y", 0, -1)
-                    Me.fpS.Cells(i, Me.zke.pos("총판금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("ZA_drVAL")), True), "총판", "Y", 0, -1)
+                    Me.fpS.Cells(i, Me.f그리드.pos("수령일", True, True)).Value = tempYMD & "(" & util.YOIL(tempDT, False) & ")"
+                    Me.fpS.Cells(i, Me.f그리드.pos("취소일", True, True)).Value = DrCanYMD & "(" & util.YOIL(DrCanDT, False) & ")"
+                    Me.fpS.Cells(i, Me.f그리드.pos("접수번호", True, True)).Value = util.NullToStr(.Item("ZA_drOrdRsv"))
+                    Me.fpS.Cells(i, Me.f그리드.pos("성함", True, True)).Value = util.NullToStr(.Item("ZA_Title"))
+                    Me.fpS.Cells(i, Me.f그리드.pos("금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("만족도반영금액")), True), "만족도", "Y", 0, -1)
+                    Me.fpS.Cells(i, Me.f그리드.pos("취소금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("만족도반영취소금액")), True), "만족도", "Y", 0, -1)
+                    Me.fpS.Cells(i, Me.f그리드.pos("총판금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("ZA_drVAL")), True), "총판", "Y", 0, -1)
 
                     Dim tempYMD2 As String = util.NullToStr(.Item("ZA_drCanTime"))
                     Dim tempDT2 As Date
 
                     If tempYMD2 <> "" Then
                         tempDT2 = Date.Parse(tempYMD2)
-                        Me.fpS.Cells(i, Me.zke.pos("결제시각", True, True)).Value = tempYMD2 & "(" & util.YOIL(tempDT2, False) & ")"
+                        Me.fpS.Cells(i, Me.f그리드.pos("결제시각", True, True)).Value = tempYMD2 & "(" & util.YOIL(tempDT2, False) & ")"
                     Else
-                        Me.fpS.Cells(i, Me.zke.pos("결제시각", True, True)).Value = ""
+                        Me.fpS.Cells(i, Me.f그리드.pos("결제시각", True, True)).Value = ""
                     End If
-                    Me.fpS.Cells(i, Me.zke.pos("MCU", True, True)).Value = util.NullToStr(.Item("ZA_MCU")) ' 만족도코드 
+                    Me.fpS.Cells(i, Me.f그리드.pos("MCU", True, True)).Value = util.NullToStr(.Item("ZA_MCU")) ' 만족도코드 
 
                     ' Totals use the negated amount: rows 5000 and -2000 give totalSum 3000 and
                     ' totalCount 2, while only the -2000 row counts as cancelled, adding 2000 to
@@ -145,7 +145,7 @@ Partial Public Class J_LandefenCard
     ''' Searches TBZA by name, card name and a ZA_drOrdClass range, fills fpS, colours each amount
     ''' by the row's cancel status and writes the totals, then calls F진행바초기화.
     ''' </summary>
-    Private Sub zlw()
+    Private Sub F카드사내역조회()
         Dim totalSum As Decimal
         Dim totalCount As Decimal
         Dim cancelCount As Decimal
@@ -177,7 +177,7 @@ Partial Public Class J_LandefenCard
                      " from TBZA " & _
                      " where ZA_drOrdClass >= '" & strFrom & _
                      "' and ZA_drOrdClass <= '" & strTo & _
-                     "'    and ZA_TYPE Like '%" & Me.zkj & _
+                     "'    and ZA_TYPE Like '%" & Me.n사업자번호키 & _
                      "%'    and ZA_ynType Like '%" & ZA_taName & _
                      "%'" & WORKQUERY1 & _
                      " )b order by ZA_drOrdClass desc "
@@ -209,40 +209,40 @@ Partial Public Class J_LandefenCard
                     Dim tempYMD2 As String = tempYMD.Substring(0, 4) & "/" & tempYMD.Substring(4, 2) & "/" & tempYMD.Substring(6, 2) ' 수령일 YYYY / MM / DD
 
                     Dim 수령요일 As String = util.YOIL(Date.Parse(tempYMD2), False)
-                    Me.fpS.Cells(i, Me.zke.pos("수령일", True, True)).Value = tempYMD2 & "(" & 수령요일 & ")"
+                    Me.fpS.Cells(i, Me.f그리드.pos("수령일", True, True)).Value = tempYMD2 & "(" & 수령요일 & ")"
 
                     Dim DrCanYMD As String = util.NullToStr(.Item("ZA_drOrdClass"))
                     ' ZA_drOrdClass must be at least 6 characters; characters in pairs are shown
                     ' as xx/xx/xx.
-                    Me.fpS.Cells(i, Me.zke.pos("취소일", True, True)).Value = DrCanYMD.Substring(0, 2) & "/" & DrCanYMD.Substring(2, 2) & "/" & DrCanYMD.Substring(4, 2)
+                    Me.fpS.Cells(i, Me.f그리드.pos("취소일", True, True)).Value = DrCanYMD.Substring(0, 2) & "/" & DrCanYMD.Substring(2, 2) & "/" & DrCanYMD.Substring(4, 2)
 
-                    Me.fpS.Cells(i, Me.zke.pos("접수번호", True, True)).Value = util.NullToStr(.Item("ZA_drOrdRsv"))
+                    Me.fpS.Cells(i, Me.f그리드.pos("접수번호", True, True)).Value = util.NullToStr(.Item("ZA_drOrdRsv"))
 
                     Dim payMemo As String = util.NullToStr(.Item("ZA_paymemo"))
-                    Me.fpS.Cells(i, Me.zke.pos("납부시각", True, True)).Value = util.SUBS(payMemo, 0, 3) & ":" & util.SUBS(payMemo, 4, 2) & ":" & util.SUBS(payMemo, 6, 5)
+                    Me.fpS.Cells(i, Me.f그리드.pos("납부시각", True, True)).Value = util.SUBS(payMemo, 0, 3) & ":" & util.SUBS(payMemo, 4, 2) & ":" & util.SUBS(payMemo, 6, 5)
 
-                    Me.fpS.Cells(i, Me.zke.pos("금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("ZA_drMCU")), True), "만족도", "Y", 0, -1)
-                    Me.fpS.Cells(i, Me.zke.pos("총판금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("ZA_drVAL")), True), "총판", "Y", 0, -1)
-                    Me.fpS.Cells(i, Me.zke.pos("카드명", True, True)).Value = util.NullToStr(.Item("ZA_ynType")) ' 카드명
-                    Me.fpS.Cells(i, Me.zke.pos("MCU", True, True)).Value = util.NullToStr(.Item("ZA_MCU")) ' 만족도코드 
-                    Me.fpS.Cells(i, Me.zke.pos("AD", True, True)).Value = util.NullToStr(.Item("ZA_ad")) ' AD 
+                    Me.fpS.Cells(i, Me.f그리드.pos("금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("ZA_drMCU")), True), "만족도", "Y", 0, -1)
+                    Me.fpS.Cells(i, Me.f그리드.pos("총판금액", True, True)).Value = util.TRA(util.drVAL(util.NullToStr(.Item("ZA_drVAL")), True), "총판", "Y", 0, -1)
+                    Me.fpS.Cells(i, Me.f그리드.pos("카드명", True, True)).Value = util.NullToStr(.Item("ZA_ynType")) ' 카드명
+                    Me.fpS.Cells(i, Me.f그리드.pos("MCU", True, True)).Value = util.NullToStr(.Item("ZA_MCU")) ' 만족도코드 
+                    Me.fpS.Cells(i, Me.f그리드.pos("AD", True, True)).Value = util.NullToStr(.Item("ZA_ad")) ' AD 
 
                     totalCount = totalCount + 1
 
                     Dim dz1 As Decimal = util.NullToNum(.Item("ZA_drMCU"))
-                    Me.fpS.Cells(i, Me.zke.pos("요일", True, True)).Value = 수령요일 ' YOIL
-                    Me.fpS.Cells(i, Me.zke.pos("취소요부", True, True)).Value = IIf(util.NullToStr(.Item("ZA_DrCanYN")) = "Y", "취소", "")
+                    Me.fpS.Cells(i, Me.f그리드.pos("요일", True, True)).Value = 수령요일 ' YOIL
+                    Me.fpS.Cells(i, Me.f그리드.pos("취소요부", True, True)).Value = IIf(util.NullToStr(.Item("ZA_DrCanYN")) = "Y", "취소", "")
 
                     ' The branch depends on the text already in the 취소요부 cell: cancelled rows show
                     ' the amount in red and add to cancelSum and cancelCount, others are shown in
                     ' black and add to totalSum, while totalCount counts both.
-                    If Me.fpS.Cells(i, Me.zke.pos("취소요부", True, True)).Value = "취소" Then
+                    If Me.fpS.Cells(i, Me.f그리드.pos("취소요부", True, True)).Value = "취소" Then
 
-                        Me.fpS.Cells(i, Me.zke.pos("금액", True, True)).ForeColor = System.Drawing.Color.FromArgb(255, 0, 6)
+                        Me.fpS.Cells(i, Me.f그리드.pos("금액", True, True)).ForeColor = System.Drawing.Color.FromArgb(255, 0, 6)
                         cancelSum = cancelSum + dz1
                         cancelCount = cancelCount + 1
                     Else
-                        Me.fpS.Cells(i, Me.zke.pos("금액", True, True)).ForeColor = System.Drawing.Color.Black
+                        Me.fpS.Cells(i, Me.f그리드.pos("금액", True, True)).ForeColor = System.Drawing.Color.Black
                         totalSum = totalSum + dz1
                     End If
 
