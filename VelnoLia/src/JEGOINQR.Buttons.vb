@@ -17,11 +17,11 @@ Partial Public Class JEGOINQR
     ''' </summary>
     Private abzi As Boolean
     ''' <summary>
-    ''' Index in abzm.spFIELD of the fields named "수량(1)" (abzj) and "수량(2)" (abzk), or -1 when
+    ''' Index in f품목.spFIELD of the fields named "수량(1)" (i수량1열) and "수량(2)" (i수량2열), or -1 when
     ''' absent.
     ''' </summary>
-    Private abzj As Integer
-    Private abzk As Integer
+    Private i수량1열 As Integer
+    Private i수량2열 As Integer
     ''' <summary>
     ''' Parallel lists read when ctm다중선택시순서기억 is checked: abzo holds codes in the order chosen and
     ''' abzp the quantity at the same index.
@@ -61,7 +61,7 @@ Partial Public Class JEGOINQR
                 If Me.lstItem.Cells(i, 1).Value = True Then
                     ReDim Preserve selITEM(selCnt)
                     ReDim Preserve selITEMea(selCnt)
-                    selITEM(selCnt) = Me.lstItem.Cells(i, abzm.pos("품목코드", True, True)).Value
+                    selITEM(selCnt) = Me.lstItem.Cells(i, f품목.pos("품목코드", True, True)).Value
                     selITEMea(selCnt) = Me.lstItem.Cells(i, 2).Value
                     selCnt = selCnt + 1 : End If
             Next : End If
@@ -76,11 +76,11 @@ Partial Public Class JEGOINQR
             If abzo.Count > 0 Then
                 util.arrObjADD(retArr, abzo(0), "", "") : End If
         Else
-            util.arrObjADD(retArr, Me.lstItem.Cells(nowRow, abzm.pos("낱개바코드", True, True)).Value, Me.lstItem.Cells(nowRow, abzm.pos("품명", True, True)).Value, Me.lstItem.Cells(nowRow, abzm.pos("장소", True, True)).Value)
+            util.arrObjADD(retArr, Me.lstItem.Cells(nowRow, f품목.pos("낱개바코드", True, True)).Value, Me.lstItem.Cells(nowRow, f품목.pos("품명", True, True)).Value, Me.lstItem.Cells(nowRow, f품목.pos("장소", True, True)).Value)
             ' Records the active row's code, and acdl gets the same 거래처코드/사업자번호 pair the other
             ' handlers pass.
-            xItem최근선택코드 = Me.lstItem.Cells(nowRow, abzm.pos("품목코드", True, True)).Value
-            acdl(Me.lstItem.Cells(nowRow, abzm.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(nowRow, abzm.pos("사업자번호", True, True)).Value)
+            xItem최근선택코드 = Me.lstItem.Cells(nowRow, f품목.pos("품목코드", True, True)).Value
+            acdl(Me.lstItem.Cells(nowRow, f품목.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(nowRow, f품목.pos("사업자번호", True, True)).Value)
         End If
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -99,46 +99,46 @@ Partial Public Class JEGOINQR
         If MAINWORK = "품목조회한정레벨" Or Val(SUBS(필드코드, 1, 2)) = 0 Then
             필드코드 = spREAD(0, 0) : End If
         필드숫자 = Val(SUBS(필드코드, 1, 2))
-        ' A False result stops here before abzm is created, so the grid is left unconfigured.
+        ' A False result stops here before f품목 is created, so the grid is left unconfigured.
         If CHK_FORM(필드숫자, spREAD.GetUpperBound(0), 필드코드, "") = False Then Exit Sub
 
-        abzm = New fp유틸(FpItem)
+        f품목 = New fp유틸(FpItem)
         ' Rows 0-2 are three fixed fields, and configured field i goes to row i+2. Column 4 holds
         ' the zero-based field number, so field 5 stores 4, and column 2 stays empty for
         ' configured fields.
-        ReDim abzm.spFIELD(필드숫자 + 2, 4)
-        abzm.spFIELD(0, 0) = "상품구분명"
-        abzm.spFIELD(0, 1) = ""
-        abzm.spFIELD(0, 2) = ""
-        abzm.spFIELD(0, 3) = ""
-        abzm.spFIELD(1, 0) = "자동코드"
-        abzm.spFIELD(1, 1) = ""
-        abzm.spFIELD(1, 2) = ""
-        abzm.spFIELD(1, 3) = ""
-        abzm.spFIELD(2, 0) = "품목군코드"
-        abzm.spFIELD(2, 1) = ""
-        abzm.spFIELD(2, 2) = ""
-        abzm.spFIELD(2, 3) = ""
+        ReDim f품목.spFIELD(필드숫자 + 2, 4)
+        f품목.spFIELD(0, 0) = "상품구분명"
+        f품목.spFIELD(0, 1) = ""
+        f품목.spFIELD(0, 2) = ""
+        f품목.spFIELD(0, 3) = ""
+        f품목.spFIELD(1, 0) = "자동코드"
+        f품목.spFIELD(1, 1) = ""
+        f품목.spFIELD(1, 2) = ""
+        f품목.spFIELD(1, 3) = ""
+        f품목.spFIELD(2, 0) = "품목군코드"
+        f품목.spFIELD(2, 1) = ""
+        f품목.spFIELD(2, 2) = ""
+        f품목.spFIELD(2, 3) = ""
         For i = 1 To 필드숫자
             fieldNo = Val(SUBS(필드코드, 4 * i - 1, 2))
-            abzm.spFIELD(i + 2, 0) = spREAD(fieldNo, 1)
-            abzm.spFIELD(i + 2, 1) = spREAD(fieldNo, 4)
-            abzm.spFIELD(i + 2, 3) = spREAD(fieldNo, 2)
-            abzm.spFIELD(i + 2, 4) = fieldNo - 1
+            f품목.spFIELD(i + 2, 0) = spREAD(fieldNo, 1)
+            f품목.spFIELD(i + 2, 1) = spREAD(fieldNo, 4)
+            f품목.spFIELD(i + 2, 3) = spREAD(fieldNo, 2)
+            f품목.spFIELD(i + 2, 4) = fieldNo - 1
         Next
         ' Saved column changes, the extra ITEMA joins and then fp정의 are applied in this order, so
         ' the definition sees the finished spFIELD and spEXTEND.
-        abzm.F항목변경값불러오기(xx_품목조회화면)
-        abzm.spEXTEND = New String(2, 1) {{"ITEMA.품목군코드", "품목군"}, {"ITEMA.상품구분코드", "상품구분"}, {"ITEMA.자동코드", "숫자바코드"}}
-        abzm.fp정의(True, True)
+        f품목.F항목변경값불러오기(xx_품목조회화면)
+        f품목.spEXTEND = New String(2, 1) {{"ITEMA.품목군코드", "품목군"}, {"ITEMA.상품구분코드", "상품구분"}, {"ITEMA.자동코드", "숫자바코드"}}
+        f품목.fp정의(True, True)
 
-        abzj = -1 : abzk = -1
-        For i = 0 To abzm.spFIELD.GetUpperBound(0)
-            Select Case abzm.spFIELD(i, 0).ToUpper
+        i수량1열 = -1 : i수량2열 = -1
+        For i = 0 To f품목.spFIELD.GetUpperBound(0)
+            Select Case f품목.spFIELD(i, 0).ToUpper
                 Case "수량(1)"
-                    abzj = i
+                    i수량1열 = i
                 Case "수량(2)"
-                    abzk = i : End Select
+                    i수량2열 = i : End Select
 
         Next
 
@@ -197,9 +197,9 @@ Partial Public Class JEGOINQR
             Me.lstItem.SetActiveCell(0, 0)
             Me.lstItem.AddSelection(0, 0, 1, 1)
         End If
-        Me.lstItem.SetColumnVisible(abzm.pos("ITEMA.숫자바코드", True, True), False)
-        Me.lstItem.SetColumnVisible(abzm.pos("거래처번호", True, True), False)
-        Me.lstItem.SetColumnVisible(abzm.pos("거래처코드", True, True), False)
+        Me.lstItem.SetColumnVisible(f품목.pos("ITEMA.숫자바코드", True, True), False)
+        Me.lstItem.SetColumnVisible(f품목.pos("거래처번호", True, True), False)
+        Me.lstItem.SetColumnVisible(f품목.pos("거래처코드", True, True), False)
         ' Column 0 stays in the grid but is shrunk to 1 pixel, and FrozenColumnCount 2 pins
         ' columns 0 and 1.
         Me.lstItem.Columns(0).Width = 1
@@ -221,13 +221,13 @@ Partial Public Class JEGOINQR
     Private Sub bt품목수정_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품목수정.Click
         Dim nowRow As Integer = Me.lstItem.ActiveRowIndex
         If Me.abzi = True Or Me.lstItem.RowCount = 0 Or Me.bt품목수정.Enabled = False Then Exit Sub
-        Me.abyt = Me.lstItem.Cells(nowRow, abzm.pos("품목코드", True, True)).Value
+        Me.n품목코드 = Me.lstItem.Cells(nowRow, f품목.pos("품목코드", True, True)).Value
         ' Codes listed in config.x특수목적품목코드 can't be edited or deleted from this window.
-        If Array.IndexOf(config.x특수목적품목코드, Me.abyt) > -1 Then MsgBox("※ 해당상품은 지정급식 품목입니다." & vbNewLine & "잘못건드는경우 정산품목과 누계 연결이 깨집니다." & vbNewLine & "여기서는 수정불가 하오니 " & vbNewLine & "지정급식 영업사원에게 연락바랍니다.", MsgBoxStyle.Critical, "LormeLia") : Exit Sub
-        If Me.abyt = 0 Then MsgBox("조회전에 먼저 자료부터 읽어주세요") : Exit Sub
-        acdl(Me.lstItem.Cells(nowRow, abzm.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(nowRow, abzm.pos("사업자번호", True, True)).Value)
+        If Array.IndexOf(config.x특수목적품목코드, Me.n품목코드) > -1 Then MsgBox("※ 해당상품은 지정급식 품목입니다." & vbNewLine & "잘못건드는경우 정산품목과 누계 연결이 깨집니다." & vbNewLine & "여기서는 수정불가 하오니 " & vbNewLine & "지정급식 영업사원에게 연락바랍니다.", MsgBoxStyle.Critical, "LormeLia") : Exit Sub
+        If Me.n품목코드 = 0 Then MsgBox("조회전에 먼저 자료부터 읽어주세요") : Exit Sub
+        acdl(Me.lstItem.Cells(nowRow, f품목.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(nowRow, f품목.pos("사업자번호", True, True)).Value)
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
-        Dim frm As Form = F품목화면(xx품목조회화면, abyt, is포스)
+        Dim frm As Form = F품목화면(xx품목조회화면, n품목코드, is포스)
         frm.MinimizeBox = False
         frm.ShowDialog()
         If frm.DialogResult = Windows.Forms.DialogResult.OK Then
@@ -237,7 +237,7 @@ Partial Public Class JEGOINQR
             Me.abyq.Start()
             DataLoad(False, False, 0)
             F품목목록채우기(False)
-            F품목행선택(Me.abyt)
+            F품목행선택(Me.n품목코드)
         End If
         frm.Dispose()
         Me.FpItem.Focus()
@@ -251,12 +251,12 @@ Partial Public Class JEGOINQR
         Dim foundRow As Integer
         Dim 함수변수 As Integer
         For 함수변수 = 0 To Me.lstItem.RowCount - 1
-            If Me.lstItem.Cells(함수변수, abzm.pos("품목코드", True, True)).Value = itemCode Then
+            If Me.lstItem.Cells(함수변수, f품목.pos("품목코드", True, True)).Value = itemCode Then
                 Me.lstItem.SetActiveCell(함수변수, 0)
                 Me.lstItem.AddSelection(함수변수, 0, 1, 1)
                 Me.FpItem.ShowRow(0, 함수변수, FarPoint.Win.Spread.VerticalPosition.Top)
                 foundRow = 함수변수
-                acdl(Me.lstItem.Cells(foundRow, abzm.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(foundRow, abzm.pos("사업자번호", True, True)).Value)
+                acdl(Me.lstItem.Cells(foundRow, f품목.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(foundRow, f품목.pos("사업자번호", True, True)).Value)
                 Exit For
             End If
         Next
@@ -265,11 +265,11 @@ Partial Public Class JEGOINQR
         If Me.abzi = True Or Me.lstItem.RowCount = 0 Then Exit Sub
         Dim nowRow As Integer = Me.lstItem.ActiveRowIndex
         Dim frmAS As Form
-        Me.abyt = Me.lstItem.Cells(nowRow, abzm.pos("품목코드", True, True)).Value
-        If Me.abyt = 0 Then MsgBox("조회전에 먼저 자료부터 읽어주세요") : Exit Sub
-        acdl(Me.lstItem.Cells(nowRow, abzm.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(nowRow, abzm.pos("사업자번호", True, True)).Value)
+        Me.n품목코드 = Me.lstItem.Cells(nowRow, f품목.pos("품목코드", True, True)).Value
+        If Me.n품목코드 = 0 Then MsgBox("조회전에 먼저 자료부터 읽어주세요") : Exit Sub
+        acdl(Me.lstItem.Cells(nowRow, f품목.pos("거래처코드", True, True)).Value, Me.lstItem.Cells(nowRow, f품목.pos("사업자번호", True, True)).Value)
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
-        frmAS = F품목화면(xx품목조회화면, Me.abyt, False)
+        frmAS = F품목화면(xx품목조회화면, Me.n품목코드, False)
         If Me.is메인메뉴 Then
             ' From the main menu the screen is modeless, and it is parented to n메인폼 only when
             ' setting "in부모데이타퇴장시화면닫기" is 0.
@@ -288,16 +288,16 @@ Partial Public Class JEGOINQR
     Private Sub bt삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt삭제.Click
         If Me.abzi = True Or Me.bt삭제.Enabled = False Or Me.lstItem.RowCount = 0 Then Exit Sub
         Dim nowRow As Integer = Me.lstItem.ActiveRowIndex
-        Me.abyt = Me.lstItem.Cells(nowRow, abzm.pos("품목코드", True, True)).Value
-        Me.abyw = Me.lstItem.Cells(nowRow, abzm.pos("품명", True, True)).Value
-        Me.abyx = Me.lstItem.Cells(nowRow, abzm.pos("바코드", True, True)).Value
-        If Array.IndexOf(config.x특수목적품목코드, Me.abyt) > -1 Then MsgBox("※ 해당상품은 지정급식 품목입니다." & vbNewLine & "잘못건드는경우 정산품목과 누계 연결이 깨집니다." & vbNewLine & "여기서는 삭제불가 하오니 " & vbNewLine & "지정급식 영업사원에게 연락바랍니다.", MsgBoxStyle.Critical, "LormeLia") : Exit Sub
-        If Me.abyt = 0 Then MsgBox("조회전에 먼저 자료부터 읽어주세요") : Exit Sub
+        Me.n품목코드 = Me.lstItem.Cells(nowRow, f품목.pos("품목코드", True, True)).Value
+        Me.abyw = Me.lstItem.Cells(nowRow, f품목.pos("품명", True, True)).Value
+        Me.abyx = Me.lstItem.Cells(nowRow, f품목.pos("바코드", True, True)).Value
+        If Array.IndexOf(config.x특수목적품목코드, Me.n품목코드) > -1 Then MsgBox("※ 해당상품은 지정급식 품목입니다." & vbNewLine & "잘못건드는경우 정산품목과 누계 연결이 깨집니다." & vbNewLine & "여기서는 삭제불가 하오니 " & vbNewLine & "지정급식 영업사원에게 연락바랍니다.", MsgBoxStyle.Critical, "LormeLia") : Exit Sub
+        If Me.n품목코드 = 0 Then MsgBox("조회전에 먼저 자료부터 읽어주세요") : Exit Sub
         ' Deletion is delegated to WS_ITEM by calling its bt삭제_Click directly in external-call
         ' mode, and its DialogResult reports success.
         Dim frmWS As New WS_ITEM
         frmWS.p외부호출작업 = True
-        frmWS.Now품목코드 = abyt
+        frmWS.Now품목코드 = n품목코드
         frmWS.Now품명 = abyw
         frmWS.bt삭제_Click(sender, e)
         If (frmWS.DialogResult = System.Windows.Forms.DialogResult.OK) Then
@@ -328,11 +328,11 @@ Partial Public Class JEGOINQR
         ' Declared As Object, so F실행, isDATA_REFUSED and 저장후종료 are bound late. The variable is
         ' then reused for the item screen when F실행 returns a positive code.
         Dim frmAS_item As Object = New ItemGet("선택없이바로실행", 0, 1, False)
-        Me.abyt = frmAS_item.F실행("", "")
+        Me.n품목코드 = frmAS_item.F실행("", "")
         frmAS_item.Dispose()
-        Me.abyu = Me.abyt
-        If Me.abyt > 0 Then
-            frmAS_item = F품목화면(xx품목조회화면, Me.abyt, is포스)
+        Me.abyu = Me.n품목코드
+        If Me.n품목코드 > 0 Then
+            frmAS_item = F품목화면(xx품목조회화면, Me.n품목코드, is포스)
             frmAS_item.isDATA_REFUSED = False
             frmAS_item.저장후종료()
             If frmAS_item.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -340,7 +340,7 @@ Partial Public Class JEGOINQR
                 Me.abyq.Start()
                 DataLoad(False, False, Me.abyu)
                 F품목목록채우기(False)
-                F품목행선택(Me.abyt)
+                F품목행선택(Me.n품목코드)
             End If
             frmAS_item.Dispose()
         End If

@@ -9,15 +9,15 @@ Imports System.Web.HttpUtility
 Partial Public Class JEGOINQR
     Inherits System.Windows.Forms.Form
 
-    Dim abyt As Int32
+    Dim n품목코드 As Int32
     Dim abyu As Int32
-    Private abzm As fp유틸
-    Dim abzr As DataTable
+    Private f품목 As fp유틸
+    Dim dt대대분류 As DataTable
     Dim abzu As DataTable
     Dim abzz As Long
     Dim acaa As Date
-    Dim acag As C본사재고
-    Private acah As DataTable
+    Dim o본사현재고 As C본사재고
+    Private dt본사재고 As DataTable
     Private acai As DataTable
 
 
@@ -40,15 +40,15 @@ Partial Public Class JEGOINQR
         Dim is거래품목로드 As Boolean = False
 
         Dim Fields As String = dr설정("LORMELIA.dbo.JEGOINQR.FIELD_NAME")
-        For idx = 3 To abzm.spFIELD.GetUpperBound(0)
-            Select Case abzm.spFIELD(idx, 3)
+        For idx = 3 To f품목.spFIELD.GetUpperBound(0)
+            Select Case f품목.spFIELD(idx, 3)
                 Case dr설정("비고"), dr설정("FITEM.UNITQTY"), dr설정("FITEM.SPLDATE_I"), dr설정("JEGOLOG.TYPE"), dr설정("실사후구분"), dr설정("JEGOLOG.ITEM_ADMIN_CODE")
                 Case Else
-                    pos = drAT(dr설정("입출고표기필드"), abzm.spFIELD(idx, 3), False)
+                    pos = drAT(dr설정("입출고표기필드"), f품목.spFIELD(idx, 3), False)
                     If pos = 0 Then
-                        Fields = Fields & ", " & abzm.spFIELD(idx, 3)
+                        Fields = Fields & ", " & f품목.spFIELD(idx, 3)
                     ElseIf pos <> 1 Then
-                        Fields = Fields & ", " & SUBS(abzm.spFIELD(idx, 3), 1, pos - 1)
+                        Fields = Fields & ", " & SUBS(f품목.spFIELD(idx, 3), 1, pos - 1)
                     End If
             End Select
         Next
@@ -89,7 +89,7 @@ Partial Public Class JEGOINQR
             End If
         End If
 
-        If abyt > 0 AndAlso w1_1.Trim.Length > 0 Then
+        If n품목코드 > 0 AndAlso w1_1.Trim.Length > 0 Then
             w1_1 = dr설정("빈칸(-ORDER필드반전") & w1_1 & dr설정("빈칸ORDER필드반전") & abyu
             abyu = 0
         End If
@@ -148,12 +148,12 @@ Partial Public Class JEGOINQR
             Exit Sub
         End Try
 
-        If abzm.pos(dr설정("XYZ"), False, True) > -1 Then
+        If f품목.pos(dr설정("XYZ"), False, True) > -1 Then
             oda = New OleDb.OleDbDataAdapter(dr설정("SELECT_STS"), OleDbConnection1)
-            abzr = New DataTable
+            dt대대분류 = New DataTable
             ''데이터 메모리에 Load
             Try
-                oda.Fill(abzr)
+                oda.Fill(dt대대분류)
             Catch exp As Exception
                 Me.Cursor = Cursors.Arrow
                 MsgBox(exp.Message & dr설정("개행한칸") & sqlStr, MsgBoxStyle.Critical, "ZUP에러")
@@ -161,15 +161,15 @@ Partial Public Class JEGOINQR
             End Try
         End If
 
-        If abzm.pos("ADVICE_STS", False, True) > -1 Or abzm.pos("ADVICE_sts_flag", False, True) > -1 Then
+        If f품목.pos("ADVICE_STS", False, True) > -1 Or f품목.pos("ADVICE_sts_flag", False, True) > -1 Then
             sqlStr = dr설정("SELECT_FROM_ADVICE")
             acai = New DataTable
             oda = New System.Data.OleDb.OleDbDataAdapter(sqlStr, OleDbConnection1)
             oda.Fill(acai)
             acai.DefaultView.Sort = dr설정("DATE_sts_ITEM_LOCATION")
-            acah = New DataTable
-            acag = New C본사재고(acah)
-            acag.F본사현재고산출(OleDbConnection1)
+            dt본사재고 = New DataTable
+            o본사현재고 = New C본사재고(dt본사재고)
+            o본사현재고.F본사현재고산출(OleDbConnection1)
 
         End If
 

@@ -9,11 +9,11 @@ Partial Public Class JEGOINQR
     Private dtm_지점예약박스재고 As DataTable
     Private dtm_지점입고박스환산 As DataTable
     ''' <summary>
-    ''' Lot quantities of the sheet's two lot columns (acad, acae, built in the load only when the
+    ''' Lot quantities of the sheet's two lot columns (o로트수량1, o로트수량2, built in the load only when the
     ''' column is shown) and the item's packed code flags (acaf), decoded again for each row.
     ''' </summary>
-    Private acad As ITEM_로트
-    Private acae As ITEM_로트
+    Private o로트수량1 As ITEM_로트
+    Private o로트수량2 As ITEM_로트
     Private acaf As New ITEM_CODE4
     ''' <summary>
     ''' Set for the old layout of this screen; the handlers that serve only one layout test it.

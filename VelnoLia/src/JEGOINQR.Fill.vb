@@ -5,7 +5,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Fills lstItem with one row per entry of dt_pub's DefaultView, working out each laid-out
     ''' column from the row itself, from helper objects or from lookup tables. It first builds
-    ''' only the helpers whose columns abzm reports as present: a per-customer price lookup, two
+    ''' only the helpers whose columns f품목 reports as present: a per-customer price lookup, two
     ''' lot counters, and branch, head-office and box stock objects. When branch or
     ''' incoming/outgoing columns are shown, it opens one OleDb connection to load branch stock
     ''' and incoming and outgoing totals. The per-row loop writes every field from column 3 up,
@@ -28,9 +28,9 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
         ' the view. It stays all zeros unless the customer block below fills it.
         Dim a매출대표ID(dt_pub.Rows.Count - 1) As Integer
         Dim a전송데이터() As String = New String() {}
-        ' abzm.pos gives the grid column for a field name, or -1 when that field is not laid
+        ' f품목.pos gives the grid column for a field name, or -1 when that field is not laid
         ' out. This pattern decides which helpers and queries are built at all.
-        If p거래처코드 > 0 AndAlso abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337436), False, True) > -1 Then
+        If p거래처코드 > 0 AndAlso f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337436), False, True) > -1 Then
             For i = 0 To dt_pub.Rows.Count - 1
                 ' Missing values become 0 through NullToNum, so rows without an ID put zeros
                 ' in the array passed to 최종매출단가.
@@ -42,42 +42,42 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
         ' An empty i조회일자 stands for no date limit. It is passed to every stock helper built
         ' below.
         If ck재고일자적용.Checked Then i조회일자 = util.DTOC(dt재고일자.Value, False, 0)
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337464), False, True) > -1 Then
-            acad = New ITEM_로트(Me, False)
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337464), False, True) > -1 Then
+            o로트수량1 = New ITEM_로트(Me, False)
         End If
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337476), False, True) > -1 Then
-            acae = New ITEM_로트(Me, True)
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337476), False, True) > -1 Then
+            o로트수량2 = New ITEM_로트(Me, True)
         End If
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337492), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337504), False, True) > -1 Then
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337492), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337504), False, True) > -1 Then
             ' The header texts are rewritten before C매장재고 is built, and only when their
             ' columns exist.
-            If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337520), False, True) > -1 Then lstItem.ColumnHeader.Cells(0, abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337532), False, True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337544)
-            If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337556), False, True) > -1 Then lstItem.ColumnHeader.Cells(0, abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337572), False, True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337588)
-            o매장재고 = New C매장재고(dt_pub, lstItem, abzm, i조회일자)
+            If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337520), False, True) > -1 Then lstItem.ColumnHeader.Cells(0, f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337532), False, True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337544)
+            If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337556), False, True) > -1 Then lstItem.ColumnHeader.Cells(0, f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337572), False, True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337588)
+            o매장재고 = New C매장재고(dt_pub, lstItem, f품목, i조회일자)
         End If
 
         ' With svFJEGO = 0, head-office stock is bound to the query date and needed by many
         ' columns. With svFJEGO >= 1, only two columns need it and no date is given to the
         ' constructor.
-        If config.svFJEGO = 0 AndAlso (abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337604), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337612), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337624), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337636), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337644), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337658), False, True) > -1 Or abzm.pos(config.cfgFPHANG1 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337670), False, True) > -1 Or abzm.pos(config.cfgFPHANG2 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337678), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337686), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337700), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337710), False, True) > -1) Then
-            o본사재고 = New C본사재고(dt_pub, lstItem, abzm, i조회일자)
-        ElseIf config.svFJEGO >= 1 AndAlso (abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337724), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337736), False, True) > -1) Then
-            o본사재고 = New C본사재고(dt_pub, lstItem, abzm, "")
+        If config.svFJEGO = 0 AndAlso (f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337604), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337612), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337624), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337636), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337644), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337658), False, True) > -1 Or f품목.pos(config.cfgFPHANG1 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337670), False, True) > -1 Or f품목.pos(config.cfgFPHANG2 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337678), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337686), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337700), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337710), False, True) > -1) Then
+            o본사재고 = New C본사재고(dt_pub, lstItem, f품목, i조회일자)
+        ElseIf config.svFJEGO >= 1 AndAlso (f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337724), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337736), False, True) > -1) Then
+            o본사재고 = New C본사재고(dt_pub, lstItem, f품목, "")
         End If
         ' Applied after construction, so the date condition reaches o본사재고 even in the svFJEGO
         ' >= 1 branch, which passed an empty date.
         If ck재고일자적용.Checked AndAlso o본사재고 IsNot Nothing Then o본사재고.ddate조건 = util.DTOC(dt재고일자.Value, False, 0)
 
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337748), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337760), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337772), False, True) > -1 Then
-            If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337788), False, True) > -1 Then lstItem.ColumnHeader.Cells(0, abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337804), False, True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337820)
-            o박스재고 = New C박스재고(dt_pub, lstItem, abzm, i조회일자)
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337748), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337760), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337772), False, True) > -1 Then
+            If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337788), False, True) > -1 Then lstItem.ColumnHeader.Cells(0, f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337804), False, True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337820)
+            o박스재고 = New C박스재고(dt_pub, lstItem, f품목, i조회일자)
         End If
 
         ' aLOT and dt지점현재고 are declared outside the block so that the per-row loop can use
         ' them. When the block is skipped they stay empty.
         Dim aLOT() As Integer = New Integer() {}
         Dim dt지점현재고 As New DataTable
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337836), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337852), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337868), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337880), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337896), False, True) > -1 Or abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337910), False, True) > -1 Then
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337836), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337852), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337868), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337880), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337896), False, True) > -1 Or f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2337910), False, True) > -1 Then
             Dim mydb As New System.Data.OleDb.OleDbConnection(config.ConnStr)
             mydb.Open()
             Dim i As Integer
@@ -143,8 +143,8 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
             Dim i필드 As Integer
             ' Columns 0 to 2 are not filled here. In spFIELD, slot 0 is the field key matched
             ' below, slot 1 the display format and slot 3 the source column name.
-            For i필드 = 3 To abzm.spFIELD.GetUpperBound(0)
-                Dim x1 As String = abzm.spFIELD(i필드, 3)
+            For i필드 = 3 To f품목.spFIELD.GetUpperBound(0)
+                Dim x1 As String = f품목.spFIELD(i필드, 3)
                 Dim 변환값
                 ' When the source name in slot 3 does not contain the marker string, the value
                 ' comes straight from the row under that name. Everything else is computed by
@@ -159,10 +159,10 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                                 변환값 = ""
                             End If
                     End Select
-                ElseIf config.cfgFPHANG3.Trim <> "" AndAlso abzm.spFIELD(i필드, 3) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338678) Then
+                ElseIf config.cfgFPHANG3.Trim <> "" AndAlso f품목.spFIELD(i필드, 3) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338678) Then
                     변환값 = dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338708))
                 Else
-                    Select Case abzm.spFIELD(i필드, 0)
+                    Select Case f품목.spFIELD(i필드, 0)
                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338720)
                             Dim p As Integer = Array.IndexOf(a매출대표ID, dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338736)))
                             If p > -1 Then
@@ -170,7 +170,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                             Else
                                 변환값 = 0
                             End If
-                        Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338748) : 변환값 = ItemUT.F대대분류명(abzr, dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338762)))
+                        Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338748) : 변환값 = ItemUT.F대대분류명(dt대대분류, dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338762)))
                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338782) : 변환값 = dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338794))
                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338806) : 변환값 = dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338820))
                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338840) : 변환값 = dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2338848))
@@ -236,7 +236,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                             ' head-office stock is shown as it is, or through Ea2Box with 0 as
                             ' its first argument.
                             If 이동예약수량 = 0 And i지점입고박스환산 = 0 Then
-                                If abzm.spFIELD(i필드, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339392) Then
+                                If f품목.spFIELD(i필드, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339392) Then
                                     변환값 = i재고
                                 Else
                                     변환값 = MainUt.Ea2Box(0, i재고, True, 0, 0, False)
@@ -255,7 +255,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                                     ' 125.
                                     i예약재고 = i예약재고 * i지점입고박스환산 + i지점예약박스재고
                                 End If
-                                If abzm.spFIELD(i필드, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339402) Then
+                                If f품목.spFIELD(i필드, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339402) Then
                                     변환값 = i예약재고
                                 Else
                                     변환값 = MainUt.Ea2Box(이동예약수량 + i지점입고박스환산, i예약재고, True, 0, 0, False)
@@ -268,7 +268,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                             If config.svFJEGO = 0 Then
                                 i재고 = o본사재고.F본사재고(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339538)))(1)
                             End If
-                            Select Case abzm.spFIELD(i필드, 0)
+                            Select Case f품목.spFIELD(i필드, 0)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339550), enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339558)  '구매필요수량
                                     ' Shortfall is the row's target quantity minus stock,
                                     ' clamped at zero. For example, 8 - 10 = -2 gives 0, while
@@ -278,7 +278,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                                     ' One key shows the shortfall quantity. The other
                                     ' multiplies it by a row price and formats it with
                                     ' xxPICGUM.
-                                    If abzm.spFIELD(i필드, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339584) Then
+                                    If f품목.spFIELD(i필드, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339584) Then
                                         변환값 = i구매필요수량
                                     Else
                                         변환값 = util.TRG(i구매필요수량 * dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339592)), config.xxPICGUM, enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339604))
@@ -294,35 +294,35 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                                     Else
                                         변환값 = config.a품목구분(0)
                                     End If
-                                    ' abzj is the cell that gets coloured. Without it only the
+                                    ' i수량1열 is the cell that gets coloured. Without it only the
                                     ' label is set and the colouring below is skipped.
-                                    If abzj <= -1 Then Exit Select
+                                    If i수량1열 <= -1 Then Exit Select
                                     ' A stored colour string is split into two HTML colours,
                                     ' background first and foreground second. It also colours
-                                    ' the abzk column when that column is present.
+                                    ' the i수량2열 column when that column is present.
                                     If b색상.Trim.Length > 0 AndAlso b색상 <> enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339692) Then
                                         Dim arr() As String = util.drSPLIT(b색상, enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339730), 2, 1000)
-                                        lstItem.Cells(i행, abzj).BackColor = ColorTranslator.FromHtml(arr(0))
-                                        lstItem.Cells(i행, abzj).ForeColor = ColorTranslator.FromHtml(arr(1))
-                                        If abzk > -1 Then
-                                            lstItem.Cells(i행, abzk).BackColor = ColorTranslator.FromHtml(arr(0))
-                                            lstItem.Cells(i행, abzk).ForeColor = ColorTranslator.FromHtml(arr(1))
+                                        lstItem.Cells(i행, i수량1열).BackColor = ColorTranslator.FromHtml(arr(0))
+                                        lstItem.Cells(i행, i수량1열).ForeColor = ColorTranslator.FromHtml(arr(1))
+                                        If i수량2열 > -1 Then
+                                            lstItem.Cells(i행, i수량2열).BackColor = ColorTranslator.FromHtml(arr(0))
+                                            lstItem.Cells(i행, i수량2열).ForeColor = ColorTranslator.FromHtml(arr(1))
                                         End If
                                     Else
                                         ' Stock below the row's threshold turns the cell
                                         ' salmon, but only when a certain column is absent
                                         ' from the layout. Otherwise the colour depends on the
                                         ' category.
-                                        If i재고 < dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339736)) And abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339750), False, True) = -1 Then
-                                            lstItem.Cells(i행, abzj).BackColor = Color.FromArgb(255, 153, 128)
+                                        If i재고 < dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339736)) And f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2339750), False, True) = -1 Then
+                                            lstItem.Cells(i행, i수량1열).BackColor = Color.FromArgb(255, 153, 128)
                                         Else
                                             ' Category 1 gets the strongest green, 5 a lighter
                                             ' one and 2 to 4 the palest. Any other category
                                             ' leaves the background unchanged.
                                             Select Case 품목구분
-                                                Case 1 : lstItem.Cells(i행, abzj).BackColor = Color.FromArgb(41, 204, 0)
-                                                Case 5 : lstItem.Cells(i행, abzj).BackColor = Color.FromArgb(133, 255, 102)
-                                                Case 2, 3, 4 : lstItem.Cells(i행, abzj).BackColor = Color.FromArgb(214, 255, 204)
+                                                Case 1 : lstItem.Cells(i행, i수량1열).BackColor = Color.FromArgb(41, 204, 0)
+                                                Case 5 : lstItem.Cells(i행, i수량1열).BackColor = Color.FromArgb(133, 255, 102)
+                                                Case 2, 3, 4 : lstItem.Cells(i행, i수량1열).BackColor = Color.FromArgb(214, 255, 204)
                                             End Select
                                         End If
                                     End If
@@ -341,7 +341,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                             ' The key's position in a확장단가JW, offset by 12, chooses the slot
                             ' read by F출고JS변환값. For example, position 0 reads slot 12, and a
                             ' key not in the array gives -1 and reads slot 11.
-                            Dim p As Integer = Array.IndexOf(config.a확장단가JW, abzm.spFIELD(i필드, 0))
+                            Dim p As Integer = Array.IndexOf(config.a확장단가JW, f품목.spFIELD(i필드, 0))
                             변환값 = util.TRA(MainUt.F출고JS변환값(util.NullToStr(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340120))), p + 12), config.xxPICPR, enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340134), -1, -1)
                         Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340140)
                             변환값 = util.SUBS(util.NullToStr(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340152))), 1, 6).Trim
@@ -386,11 +386,11 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                             Dim 실판매가능 As Decimal = 지점재고 + i재고 + 입고 - 출고
                             Dim 창고재고 As Decimal = 지점재고 + i재고
                             ' Salmon marks rows whose sellable quantity is below the row's
-                            ' threshold, but only when abzj and both named columns exist.
-                            If abzj > -1 And abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340410), False, True) > -1 And abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340418), False, True) > -1 And 실판매가능 < dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340430)) Then
-                                lstItem.Cells(i행, abzj).BackColor = Color.FromArgb(255, 153, 128)
+                            ' threshold, but only when i수량1열 and both named columns exist.
+                            If i수량1열 > -1 And f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340410), False, True) > -1 And f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340418), False, True) > -1 And 실판매가능 < dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340430)) Then
+                                lstItem.Cells(i행, i수량1열).BackColor = Color.FromArgb(255, 153, 128)
                             End If
-                            Select Case abzm.spFIELD(i필드, 0)
+                            Select Case f품목.spFIELD(i필드, 0)
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340444) : 변환값 = 입고
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340460) : 변환값 = 출고
                                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340476) : 변환값 = 실판매가능
@@ -402,7 +402,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                                     ' row.
                                     acaf.Decoding(util.NullToStr(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340524))))
                                     If acaf.isLOT Then
-                                        변환값 = acad.로트수량(i품목)
+                                        변환값 = o로트수량1.로트수량(i품목)
                                     ElseIf 포장단위 > 0 Then
                                         변환값 = 창고재고 / 포장단위
                                     Else
@@ -412,7 +412,7 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                                     Dim 포장단위 As Decimal = util.NullToNum(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340554)))
                                     acaf.Decoding(util.NullToStr(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340564))))
                                     If acaf.isLOT Then
-                                        변환값 = acae.로트수량(i품목)
+                                        변환값 = o로트수량2.로트수량(i품목)
                                     ElseIf 포장단위 > 0 Then
                                         변환값 = i재고 / 포장단위
                                     Else
@@ -437,15 +437,15 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
                 ' Slot 1 picks the output form: empty gives plain text, a marker value gives a
                 ' photo cell, a numeric value gives a sortable number through f숫자소트변환, and
                 ' anything else gives text.
-                If util.EMPTY(abzm.spFIELD(i필드, 1)) Then
+                If util.EMPTY(f품목.spFIELD(i필드, 1)) Then
                     lstItem.Cells(k, i필드).CellType = util_Farpoint.TxtCell
                     lstItem.Cells(k, i필드).Text = util.NullToStr(변환값)
-                ElseIf abzm.spFIELD(i필드, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340694) Then
+                ElseIf f품목.spFIELD(i필드, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340694) Then
                     ' CallByName reads the named property late-bound from the row value before
                     ' PHOTO인식 fills the cell.
                     ItemUT.PHOTO인식(lstItem, k, i필드, util.NullToStr(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340704))), CallByName(dt(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340718)), enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340732), CallType.Get))
                 ElseIf util.drTYPE(변환값) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340744) Then
-                    lstItem.Cells(k, i필드).Value = abzm.f숫자소트변환(util.NullToNum(변환값), abzm.spFIELD(i필드, 1), False)
+                    lstItem.Cells(k, i필드).Value = f품목.f숫자소트변환(util.NullToNum(변환값), f품목.spFIELD(i필드, 1), False)
                 Else
                     lstItem.Cells(k, i필드).CellType = util_Farpoint.TxtCell
                     lstItem.Cells(k, i필드).Text = 변환값
@@ -454,9 +454,9 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
             Dim i확장 As Integer
             ' Extended columns are copied raw from the row. Here pos is called with True as
             ' its first flag, unlike the lookups above.
-            For i확장 = 0 To abzm.spEXTEND.GetUpperBound(0)
-                Dim 확장 As String = abzm.spEXTEND(i확장, 0)
-                lstItem.Cells(k, abzm.pos(확장, True, True)).Value = dt(확장)
+            For i확장 = 0 To f품목.spEXTEND.GetUpperBound(0)
+                Dim 확장 As String = f품목.spEXTEND(i확장, 0)
+                lstItem.Cells(k, f품목.pos(확장, True, True)).Value = dt(확장)
             Next
             ' A matching status value greys out the whole row, on top of any cell colours set
             ' above.
@@ -475,9 +475,9 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
         Next
 
         ' Branch headers are renamed after the fill, each only when its column is laid out.
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340790), False, True) > -1 Then o매장재고.F지점재고헤더변경()
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340802), False, True) > -1 Then o매장재고.F지점박스재고헤더변경()
-        If abzm.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340818), False, True) > -1 Then o매장재고.F지점박스환산헤더변경()
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340790), False, True) > -1 Then o매장재고.F지점재고헤더변경()
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340802), False, True) > -1 Then o매장재고.F지점박스재고헤더변경()
+        If f품목.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340818), False, True) > -1 Then o매장재고.F지점박스환산헤더변경()
 
         Me.Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340834) & CStr(lstItem.RowCount) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340858) & util.StrIF(is메인메뉴, enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340868), enOkNhWuVuCNOPbMVj.eaFkVdCf4(2340884))
         ' Sorting runs only when one setting is positive and another is 0. It is on columns 3,
@@ -499,9 +499,9 @@ Partial Public Class JEGOINQR : Inherits System.Windows.Forms.Form
             End Select
             lstItem.SortRows(0, lstItem.RowCount, arrST)
         End If
-        ' The first cell is made active and selected only when abyt is 0 and the grid has
+        ' The first cell is made active and selected only when n품목코드 is 0 and the grid has
         ' rows.
-        If abyt = 0 And lstItem.RowCount > 0 Then
+        If n품목코드 = 0 And lstItem.RowCount > 0 Then
             lstItem.SetActiveCell(0, 0)
             lstItem.AddSelection(0, 0, 1, 1)
         End If

@@ -6,10 +6,10 @@ Partial Public Class J_CustTeltaDex1906
 
     Dim aanm As String
 
-    Dim aaps As String
+    Dim c적요 As String
 
     Dim aarr As Boolean
-    Dim aars As Integer
+    Dim n자동매칭건수 As Integer
 
     Private Function aaus() As Boolean
         If C닷넷버전.닷넷46이상체크() = False Then
@@ -180,11 +180,11 @@ Partial Public Class J_CustTeltaDex1906
             For nrow = 0 To dt.DefaultView.Count - 1
                 dr = dt.DefaultView.Item(nrow)
 
-                aaps = ""
-                aaps = util.NullToStr(dr.Item("적요"))
+                c적요 = ""
+                c적요 = util.NullToStr(dr.Item("적요"))
 
                 Dim arSt() As String
-                arSt = util.drSPLIT(aaps, "|", 13, 1000)
+                arSt = util.drSPLIT(c적요, "|", 13, 1000)
 
                 If arSt(11) = "" And util.NullToNum(dr.Item("referbed")) > 0 Then
                     Dim strJDdate As String = util.NullToStr(dr.Item("j_ddate"))
@@ -237,14 +237,14 @@ Partial Public Class J_CustTeltaDex1906
                     cmd2.CommandText = VOICHT_Str
                     cmd2.Parameters.AddWithValue("?", strJDdate)
                     cmd2.Parameters.AddWithValue("?", strJDdate)
-                    cmd2.Parameters.AddWithValue("?", aaps)
-                    cmd2.Parameters.AddWithValue("?", aaps)
+                    cmd2.Parameters.AddWithValue("?", c적요)
+                    cmd2.Parameters.AddWithValue("?", c적요)
                     cmd2.Parameters.AddWithValue("?", util.NullToStr(dr.Item("j_ddate")))
                     result = CStr(cmd2.ExecuteScalar())
                     objConn2.Close()
 
-                    aaps = result
-                    getBigo = aaps
+                    c적요 = result
+                    getBigo = c적요
                 End If
 
                 dr = Nothing
@@ -257,7 +257,7 @@ Partial Public Class J_CustTeltaDex1906
 
         If fpS.RowCount = 0 Then Exit Sub
 
-        aars = 0 '자동 매칭 완료건수
+        n자동매칭건수 = 0 '자동 매칭 완료건수
         aarr = False
 
         If chk다중선택.Checked = True Then
@@ -315,11 +315,11 @@ Partial Public Class J_CustTeltaDex1906
             End If
         End If
 
-        If aars > 0 Then
+        If n자동매칭건수 > 0 Then
             If aarr Then
-                MsgBox("자동 매칭되는 갯수가 존재하지 않습니다" + aars.ToString + "건이 매칭")
+                MsgBox("자동 매칭되는 갯수가 존재하지 않습니다" + n자동매칭건수.ToString + "건이 매칭")
             Else
-                MsgBox("자동 매칭을 몽두 완료 했습니다  " + aars.ToString + "건이 매칭되었습니다")
+                MsgBox("자동 매칭을 몽두 완료 했습니다  " + n자동매칭건수.ToString + "건이 매칭되었습니다")
             End If
         Else
             MsgBox("매칭 대상이 없습니다")

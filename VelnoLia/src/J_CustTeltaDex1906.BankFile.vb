@@ -7,8 +7,8 @@ Imports ed6Ijd6V48tSg9p6EG
 Partial Public Class J_CustTeltaDex1906
     Inherits System.Windows.Forms.Form
 
-    Private aaqc As String
-    Private aaqd As String
+    Private c조회시작일 As String
+    Private c조회종료일 As String
     Private aaqi As String
 
 #Region "itemEvent"
@@ -151,10 +151,10 @@ Partial Public Class J_CustTeltaDex1906
 
         Call J_config.알디스업데이트_체크(k은행명)
 
-        aaqc = J_config.J_DTOC(dt1.Value, True, 0)
-        aaqd = J_config.J_DTOC(dt2.Value, True, 0)
+        c조회시작일 = J_config.J_DTOC(dt1.Value, True, 0)
+        c조회종료일 = J_config.J_DTOC(dt2.Value, True, 0)
 
-        strContent = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244260) & k은행명 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244412) & k은행코드 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244446) & k계좌번호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244484) & k계좌비밀번호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244520) & k전자금융비밀번호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244554) & k계좌별명 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244590) & k전자금융사용자 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244754) & str암호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244786) & str전자금융비밀번호2 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244822) & aaqc & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244868) & aaqd & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244918) & aaqi & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2245178)
+        strContent = enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244260) & k은행명 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244412) & k은행코드 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244446) & k계좌번호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244484) & k계좌비밀번호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244520) & k전자금융비밀번호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244554) & k계좌별명 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244590) & k전자금융사용자 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244754) & str암호 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244786) & str전자금융비밀번호2 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244822) & c조회시작일 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244868) & c조회종료일 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2244918) & aaqi & enOkNhWuVuCNOPbMVj.eaFkVdCf4(2245178)
 
         sPath = J_config.junmunFilePath
         Try

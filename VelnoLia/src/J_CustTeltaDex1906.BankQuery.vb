@@ -153,13 +153,13 @@ Partial Public Class J_CustTeltaDex1906
                             fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251268), True, True)).Text = CStr(util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251276))))
                         End If
 
-                        aaps = ""
-                        aaps = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251296)))
+                        c적요 = ""
+                        c적요 = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251296)))
                         aapt = util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251310)))
 
-                        Call F행채우기(fpS, i, aaps)
+                        Call F행채우기(fpS, i, c적요)
 
-                        Dim wSplit() As String = util.drSPLIT(aaps, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251324), 12, 1000)
+                        Dim wSplit() As String = util.drSPLIT(c적요, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251324), 12, 1000)
 
                         If wSplit(11) = "" And util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251330))) > 0 Then
 
@@ -182,7 +182,7 @@ Partial Public Class J_CustTeltaDex1906
                                     CodeBfar = config.GURARR(126)
                                 End If
 
-                                Dim wSplit1() As String = util.drSPLIT(aaps, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251376), 12, 1000)
+                                Dim wSplit1() As String = util.drSPLIT(c적요, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2251376), 12, 1000)
 
                                 ch_sql = ""
 
@@ -206,7 +206,7 @@ Partial Public Class J_CustTeltaDex1906
 
                                 ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252698) + SmynCd + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252832) + CStr(util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252860)))) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252880)
 
-                                ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252916) + aaps + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252954) + CodeBfar + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252980)
+                                ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252916) + c적요 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252954) + CodeBfar + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2252980)
                                 ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253158) + util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253260))) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253270)
                                 ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253276)
                                 ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253288)
@@ -214,7 +214,7 @@ Partial Public Class J_CustTeltaDex1906
                                 ch_sql = ""
 
                                 ch_sql = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253346)
-                                ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253412) + aaps + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253450)
+                                ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253412) + c적요 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253450)
                                 ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253492) + util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253596))) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253606)
                                 ch_sql = ch_sql + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253612)
                             Else
@@ -227,8 +227,8 @@ Partial Public Class J_CustTeltaDex1906
 
                             Dim w_CODE As String = CStr(dbCmd.ExecuteScalar())
 
-                            aaps = w_CODE
-                            Call F행채우기(fpS, i, aaps)
+                            c적요 = w_CODE
+                            Call F행채우기(fpS, i, c적요)
                             Finally
                                 w_CON.Close()
                             End Try
@@ -236,7 +236,7 @@ Partial Public Class J_CustTeltaDex1906
 
                         fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253682), True, True)).Text = aapt
                         fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253690), True, True)).Value = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253710)))
-                        fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253730), True, True)).Text = aaps
+                        fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253730), True, True)).Text = c적요
                         fpS.Cells(i, aapd.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253744), True, True)).Text = aapt
 
                         If util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(2253758))) = 1 Then

@@ -1,8 +1,8 @@
 Partial Public Class J_CustTeltaDex1906
     Inherits System.Windows.Forms.Form
 
-    Dim aaqu As String
-    Dim aaqv As String
+    Dim c이전단위명 As String
+    Dim c새단위명 As String
 
 
     Dim aarg As System.Drawing.Color
@@ -26,11 +26,11 @@ Partial Public Class J_CustTeltaDex1906
 
 
         ' Read after the list closes, so this is the unit the user just picked.
-        aaqv = fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("단위명", True, True)).Text
+        c새단위명 = fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("단위명", True, True)).Text
 
         ' Picking the same unit again leaves the stored codes and quantities untouched; only a
         ' real change clears them.
-        If aaqu <> aaqv Then
+        If c이전단위명 <> c새단위명 Then
 
             fpS.Cells(CInt(ㅁㄴㅇㄹ), aaqx).Text = ""
             fpS.Cells(CInt(ㅁㄴㅇㄹ), aaqy).Text = ""
@@ -190,13 +190,13 @@ Partial Public Class J_CustTeltaDex1906
 
         ' Cleared so that a close-up without a preceding drop-down compares against an empty
         ' previous unit.
-        aaqu = ""
-        aaqv = ""
+        c이전단위명 = ""
+        c새단위명 = ""
 
     End Sub
 
     ''' <summary>
-    ''' Stores the row's current unit name in aaqu when the combo list opens, so the close-up
+    ''' Stores the row's current unit name in c이전단위명 when the combo list opens, so the close-up
     ''' handler can tell whether the choice changed.
     ''' </summary>
     Private Sub fp_ComboDropDown(ByVal a As Object, ByVal b As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ComboDropDown
@@ -205,7 +205,7 @@ Partial Public Class J_CustTeltaDex1906
         ㅁㄴㅇㄹ = fp.ActiveSheet.ActiveRowIndex
         ㅇㄴㅁㄹ = fp.ActiveSheet.ActiveColumnIndex
 
-        aaqu = fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("단위명", True, True)).Text
+        c이전단위명 = fpS.Cells(CInt(ㅁㄴㅇㄹ), aapd.pos("단위명", True, True)).Text
 
     End Sub
 

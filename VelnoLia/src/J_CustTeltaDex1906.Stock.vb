@@ -12,7 +12,7 @@ Partial Public Class J_CustTeltaDex1906
     ''' Selected outgoing warehouse; F재고이동저장 stops while it is 0.
     ''' </summary>
     Dim aank As Integer
-    Private aanw As String
+    Private c관리번호 As String
     ''' <summary>
     ''' Working flags and counters that F재고이동저장 resets at the start of every run and sets again as it
     ''' goes through the entry.
@@ -304,13 +304,13 @@ Partial Public Class J_CustTeltaDex1906
 
         ' The 관리번호 is kept in a field, so it holds the last row cancelled after this method
         ' returns.
-        aanw = fpS.Cells(rowIndex, aapd.pos("관리번호te", True, True)).Text
+        c관리번호 = fpS.Cells(rowIndex, aapd.pos("관리번호te", True, True)).Text
 
         '재고생성]
         sql = "SELECT * FROM J_stock WHERE 관리번호=?;"
 
         adapter = New OleDbDataAdapter(sql, conn)
-        adapter.SelectCommand.Parameters.AddWithValue("@관리번호", aanw)
+        adapter.SelectCommand.Parameters.AddWithValue("@관리번호", c관리번호)
         builder = New OleDbCommandBuilder(adapter)
 
         table = New DataTable
