@@ -10,24 +10,24 @@ Partial Public Class Main
     ''' The menu item last right-clicked in Menu판매_MouseUp. It stays tinted PaleTurquoise while the
     ''' confirm dialog is open and gets the Control colour back afterwards.
     ''' </summary>
-    Private afjp As System.Windows.Forms.ToolStripMenuItem
+    Private m우클릭메뉴 As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' Image chosen in F추억의아이콘 for bt전체입력 and Menu판매2_5 when the voucher icon type setting is 4.
     ''' </summary>
-    Private afjr As System.Drawing.Image
+    Private img전표입력아이콘 As System.Drawing.Image
     ''' <summary>
-    ''' Toolbar buttons restyled by F추억의아이콘. afju, afjv and afjw are read with the same index i, so
-    ''' each needs at least afjt.Length entries.
+    ''' Toolbar buttons restyled by F추억의아이콘. a도구단추2016, a원래단추그림 and a원래단추글자 are read with the same index i, so
+    ''' each needs at least a도구단추.Length entries.
     ''' </summary>
-    Private afjt() As System.Windows.Forms.ToolStripButton
-    Private afju() As System.Windows.Forms.ToolStripButton
-    Private afjv(17) As System.Drawing.Image
-    Private afjw(17) As String
+    Private a도구단추() As System.Windows.Forms.ToolStripButton
+    Private a도구단추2016() As System.Windows.Forms.ToolStripButton
+    Private a원래단추그림(17) As System.Drawing.Image
+    Private a원래단추글자(17) As String
     ''' <summary>
     ''' Text placed in tb검색 in grey when the box is left empty. GotFocus, Click and TextChanged
     ''' strip it with util.STRT before they use the box text.
     ''' </summary>
-    Private afjx As String
+    Private c검색안내문 As String
 
     ''' <summary>
     ''' Syncs the clock through util.F시계동기화, then runs the menu entry named "TioSeeK뷰어(시세조회) " by
@@ -58,38 +58,38 @@ Partial Public Class Main
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            afjp = CType(sender, ToolStripMenuItem)
-            afjp.BackColor = Color.PaleTurquoise
+            m우클릭메뉴 = CType(sender, ToolStripMenuItem)
+            m우클릭메뉴.BackColor = Color.PaleTurquoise
 
             Dim frm As frmMSGYESNO
             ' The lookup is made before the dialog, so the question matches whether the entry was
             ' in the list when the click happened.
-            Dim row As Integer = util.FSCAN(config.n메인로고폼.fp즐겨찾기, afjp.Text, 0, False, 0)
+            Dim row As Integer = util.FSCAN(config.n메인로고폼.fp즐겨찾기, m우클릭메뉴.Text, 0, False, 0)
             cts즐겨찾기추가삭제.Show(0, 0)
 
             frm = New frmMSGYESNO
             frm.Text = "즐겨찾기 추가 및 삭제 알림"
 
             If row = -1 Then
-                frm.lb메시지.Text = afjp.Text + "를 즐겨찾기에 추가하시겠습니까?"
+                frm.lb메시지.Text = m우클릭메뉴.Text + "를 즐겨찾기에 추가하시겠습니까?"
                 Dim ret = frm.ShowDialog()
                 If ret = Windows.Forms.DialogResult.Yes Then
 
-                    즐겨찾기추가(afjp.Text)
+                    즐겨찾기추가(m우클릭메뉴.Text)
                 End If
 
             Else
-                frm.lb메시지.Text = afjp.Text + "를 즐겨찾기에서 삭제하시겠습니까?"
+                frm.lb메시지.Text = m우클릭메뉴.Text + "를 즐겨찾기에서 삭제하시겠습니까?"
                 Dim ret = frm.ShowDialog()
                 If ret = Windows.Forms.DialogResult.Yes Then
 
-                    즐겨찾기삭제(afjp.Text)
+                    즐겨찾기삭제(m우클릭메뉴.Text)
                 End If
 
             End If
             ' ShowDialog blocks until the dialog closes, so the highlight is removed only after
             ' the user has answered, whatever the answer was.
-            afjp.BackColor = SystemColors.Control
+            m우클릭메뉴.BackColor = SystemColors.Control
         End If
 
     End Sub
@@ -159,13 +159,13 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Selecting all lets the next keystroke replace the whole query. The grid is shown only if
-    ''' text remains after trimming and afjx removal.
+    ''' text remains after trimming and c검색안내문 removal.
     ''' </summary>
     Private Sub tb검색_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb검색.Click
         tb검색.SelectAll()
 
         Dim s As String = tb검색.Text.Trim
-        s = util.STRT(s, afjx, "")
+        s = util.STRT(s, c검색안내문, "")
         fp즐겨찾기.Visible = s.Length > 0
 
     End Sub
@@ -234,9 +234,9 @@ Partial Public Class Main
             Exit Sub
         End If
         chk = tb검색.Text.Trim
-        s = util.STRT(chk, afjx, "").ToUpper
+        s = util.STRT(chk, c검색안내문, "").ToUpper
 
-        ' The split uses the raw text, but s uses the trimmed, afjx-stripped text.
+        ' The split uses the raw text, but s uses the trimmed, c검색안내문-stripped text.
         Dim ta() As String = util.drSPLIT(tb검색.Text, " ", 0, 1000)
 
 
@@ -273,11 +273,11 @@ Partial Public Class Main
 
     End Sub
     ''' <summary>
-    ''' Removes the afjx text and the grey colour. It switches the IME to Hangul when cfgFHAN_ON1 is
+    ''' Removes the c검색안내문 text and the grey colour. It switches the IME to Hangul when cfgFHAN_ON1 is
     ''' 1 and to Alpha when it is 2; any other value leaves the IME as it is.
     ''' </summary>
     Private Sub tb검색_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb검색.GotFocus
-        tb검색.Text = util.STRT(tb검색.Text, afjx, "")
+        tb검색.Text = util.STRT(tb검색.Text, c검색안내문, "")
 
         tb검색.ForeColor = SystemColors.ControlText
         Select Case config.cfgFHAN_ON1
@@ -295,12 +295,12 @@ Partial Public Class Main
     End Sub
     ''' <summary>
     ''' Counterpart of GotFocus. The comparison is not trimmed, so a box holding only spaces keeps
-    ''' its spaces and does not get afjx back.
+    ''' its spaces and does not get c검색안내문 back.
     ''' </summary>
     Private Sub tb검색_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb검색.Leave
 
         If tb검색.Text = "" Then
-            tb검색.Text = afjx
+            tb검색.Text = c검색안내문
             tb검색.ForeColor = Color.DarkGray
         End If
 
@@ -426,30 +426,30 @@ Partial Public Class Main
 
     End Sub
     ''' <summary>
-    ''' Restyles every afjt button by the configured icon type. Type 1 uses imglst추억 image i with no
-    ''' text, type 2 copies afju(i)'s image with afjw(i) text, and any other value uses afjv(i) with
-    ''' afjw(i) text.
+    ''' Restyles every a도구단추 button by the configured icon type. Type 1 uses imglst추억 image i with no
+    ''' text, type 2 copies a도구단추2016(i)'s image with a원래단추글자(i) text, and any other value uses a원래단추그림(i) with
+    ''' a원래단추글자(i) text.
     ''' </summary>
     Public Function F추억의아이콘()
         Dim i, img_출력타입 As Integer
         img_출력타입 = CInt(util.cfg숫자("설정", "즐겨찾기Icon출력타입", ""))
 
-        For i = 0 To afjt.Length - 1
+        For i = 0 To a도구단추.Length - 1
             Select Case img_출력타입
                 Case 1
-                    afjt(i).Image = imglst추억.Images(i)
-                    afjt(i).Text = ""
+                    a도구단추(i).Image = imglst추억.Images(i)
+                    a도구단추(i).Text = ""
                 Case 2
-                    afjt(i).Image = afju(i).Image
-                    afjt(i).Text = afjw(i)
+                    a도구단추(i).Image = a도구단추2016(i).Image
+                    a도구단추(i).Text = a원래단추글자(i)
                 Case Else
-                    afjt(i).Image = afjv(i)
-                    afjt(i).Text = afjw(i)
+                    a도구단추(i).Image = a원래단추그림(i)
+                    a도구단추(i).Text = a원래단추글자(i)
             End Select
-            afjt(i).ImageAlign = ContentAlignment.TopCenter
-            afjt(i).ImageScaling = ToolStripItemImageScaling.None
+            a도구단추(i).ImageAlign = ContentAlignment.TopCenter
+            a도구단추(i).ImageScaling = ToolStripItemImageScaling.None
             ' White pixels of each image are drawn transparent.
-            afjt(i).ImageTransparentColor = Color.White
+            a도구단추(i).ImageTransparentColor = Color.White
 
         Next i
 
@@ -458,14 +458,14 @@ Partial Public Class Main
         If util.cfg숫자("설정", "일반전표입력Icon출력타입", "") = 4 Then
 
             If (util.cfg숫자("설정", "일반전표입력_입금항목단축", "") = 0) Then
-                afjr = My.Resources.전표입력02_입금_GRN
+                img전표입력아이콘 = My.Resources.전표입력02_입금_GRN
             Else
-                afjr = My.Resources.전표입력02_입금
+                img전표입력아이콘 = My.Resources.전표입력02_입금
             End If
 
-            bt전체입력.Image = afjr
+            bt전체입력.Image = img전표입력아이콘
             bt전체입력.Text = "전표입력(일반)"
-            Menu판매2_5.Image = afjr
+            Menu판매2_5.Image = img전표입력아이콘
 
         End If
 

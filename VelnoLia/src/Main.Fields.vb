@@ -207,33 +207,33 @@ Partial Public Class Main
   ''' conversion when read. ArrayList is not synchronized; if thread중계서버 and the UI thread use the
   ''' same list, access must be locked.
   ''' </summary>
-  Private afia As ArrayList
-  Private afib As ArrayList
-  Private afic As ArrayList
-  Private afid As ArrayList
-  Private afie As ArrayList
-  Private afif As ArrayList
-  Private afig As ArrayList
-  Private afih As ArrayList
-  Private afii As ArrayList
-  Private afij As ArrayList
-  Private afik As ArrayList
-  Private afil As ArrayList
-  Private afim As ArrayList
-  Private afin As ArrayList
-  Private afio As ArrayList
-  Private afip As ArrayList
-  Private afiq As ArrayList
-  Private afir As ArrayList
-  Private afis As ArrayList
-  Private afit As ArrayList
-  Private afiu As ArrayList
-  Private afiv As ArrayList
-  Private afiw As ArrayList
-  Private afix As ArrayList
-  Private afiy As ArrayList
-  Private afiz As ArrayList
-  Private afja As ArrayList
+  Private al판매메뉴 As ArrayList
+  Private al고객메뉴 As ArrayList
+  Private al재고메뉴 As ArrayList
+  Private al원장메뉴 As ArrayList
+  Private al어음메뉴 As ArrayList
+  Private al기타메뉴 As ArrayList
+  Private al거래명세표메뉴 As ArrayList
+  Private al전표입력메뉴 As ArrayList
+  Private al세금계산서메뉴 As ArrayList
+  Private al판매현황메뉴 As ArrayList
+  Private al순위표메뉴 As ArrayList
+  Private al일보월보메뉴 As ArrayList
+  Private al회계장부메뉴 As ArrayList
+  Private al영업실적메뉴 As ArrayList
+  Private al영업원장메뉴 As ArrayList
+  Private al라벨메뉴 As ArrayList
+  Private al재고보고서메뉴 As ArrayList
+  Private al재고조사서메뉴 As ArrayList
+  Private al소요량메뉴 As ArrayList
+  Private al지점메뉴 As ArrayList
+  Private al복수거래원장메뉴 As ArrayList
+  Private al부가세원장메뉴 As ArrayList
+  Private al발주관리메뉴 As ArrayList
+  Private al수주관리메뉴 As ArrayList
+  Private al환경설정메뉴 As ArrayList
+  Private al파일메뉴 As ArrayList
+  Private al창메뉴 As ArrayList
   Private afjb As ArrayList
   ''' <summary>
   ''' Boolean fields start as False, so each flag reads False until code sets it.
@@ -261,7 +261,7 @@ Partial Public Class Main
   ''' An Image is IDisposable and may be shown by several buttons at once; disposing it while a
   ''' button still displays it makes that button's later painting fail.
   ''' </summary>
-  Private afjs As System.Drawing.Image
+  Private img전체입력원본 As System.Drawing.Image
   Private buttonImage2 As System.Drawing.Image
   ''' <summary>
   ''' Button arrays hold references to the live toolbar buttons, so setting a property through an

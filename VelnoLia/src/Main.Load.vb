@@ -472,29 +472,29 @@ Partial Public Class Main
             ctm메인화면전환0.Checked = True
         End If
 
-        afjs = bt전체입력.Image.Clone
+        img전체입력원본 = bt전체입력.Image.Clone
 
         '아이콘 0(표준),1(2015) 저장.
-        afjt = New ToolStripButton() {bt전체입력, bt매출, bt매입, bt견적, bt거래처, bt품목, bt계산서, bt거래장,
+        a도구단추 = New ToolStripButton() {bt전체입력, bt매출, bt매입, bt견적, bt거래처, bt품목, bt계산서, bt거래장,
             bt미수장, bt품목장, bt수불장, bt환경, bt일정, bt메신저, bt도움말, bt백업, bt충전, bt종료}
 
         ' The 2016 array lists its buttons in the same order as the standard array, so both sets
         ' share each index.
-        afju = New ToolStripButton() {bt전체입력2016, bt매출2016, bt매입2016, bt견적2016, bt거래처2016, bt품목2016, bt계산서2016, bt거래장2016,
+        a도구단추2016 = New ToolStripButton() {bt전체입력2016, bt매출2016, bt매입2016, bt견적2016, bt거래처2016, bt품목2016, bt계산서2016, bt거래장2016,
             bt미수장2016, bt품목장2016, bt수불장2016, bt환경2016, bt일정2016, bt메신저2016, bt도움말2016, bt백업2016, bt충전2016, bt종료2016}
-        ' afjv and afjw must hold at least as many slots as afjt (18). Each
+        ' a원래단추그림 and a원래단추글자 must hold at least as many slots as a도구단추 (18). Each
         ' image is cloned, so later changes to the buttons leave the stored copies untouched.
-        For i As Integer = 0 To afjt.Length - 1
-            afjv(i) = afjt(i).Image.Clone
-            afjw(i) = afjt(i).Text
+        For i As Integer = 0 To a도구단추.Length - 1
+            a원래단추그림(i) = a도구단추(i).Image.Clone
+            a원래단추글자(i) = a도구단추(i).Text
         Next
 
 
         ' Only 한국어 and 영어 set the search hint text. Any other language leaves tb검색 as it was.
         Select Case config.x언어
             Case "한국어", "영어"
-                afjx = "도움말및질문"
-                tb검색.Text = afjx
+                c검색안내문 = "도움말및질문"
+                tb검색.Text = c검색안내문
         End Select
     End Sub
 End Class

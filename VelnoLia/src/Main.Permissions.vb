@@ -172,9 +172,9 @@ Partial Public Class Main
                 ' set before this method runs carries over to the menu.
                 Me.Menu판매1.Image = Me.bt매출.Image
                 Me.Menu판매2.Visible = config.ChkPass(DecString(904857101), 2, "")
-                ' The same afjs member is assigned to both Menu판매2 and Menu판매2_1, so the group and
+                ' The same img전체입력원본 member is assigned to both Menu판매2 and Menu판매2_1, so the group and
                 ' its first item share one image.
-                Me.Menu판매2.Image = Me.afjs
+                Me.Menu판매2.Image = Me.img전체입력원본
                 Me.Menu판매3.Visible = config.ChkPass(DecString(904854269), 3, "")
                 Me.Menu판매3.Image = Me.bt계산서.Image
                 Me.Menu판매4.Visible = config.ChkPass(DecString(904855581), 4, "")
@@ -230,7 +230,7 @@ Partial Public Class Main
                 ' index 2 to match the parent's number. A user who fails that check loses all five
                 ' items at once.
                 Me.Menu판매2_1.Visible = config.ChkPass(DecString(904857101), 1, "") And config.ChkPass(DecString(904856133), 2, "")
-                Me.Menu판매2_1.Image = Me.afjs
+                Me.Menu판매2_1.Image = Me.img전체입력원본
                 Me.Menu판매2_2.Visible = config.ChkPass(DecString(904857101), 2, "") And config.ChkPass(DecString(904856133), 2, "")
                 Me.Menu판매2_3.Visible = config.ChkPass(DecString(20200803125314), 3, "") And config.ChkPass(DecString(904856133), 2, "")
                 Me.Menu판매2_4.Visible = config.ChkPass(DecString(20200525155546), 4, "") And config.ChkPass(DecString(904856133), 2, "")
