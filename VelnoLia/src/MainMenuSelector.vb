@@ -90,36 +90,36 @@ Partial Public Class MainMenuSelector
     ''' back with CType or DirectCast when read. Indexes are zero-based, so a list of three items
     ''' accepts 0 to 2, and reading at 3 throws ArgumentOutOfRangeException.
     ''' </summary>
-    Private agij As System.Collections.ArrayList
-    Private agik As System.Collections.ArrayList
-    Private agil As System.Collections.ArrayList
-    Private agim As System.Collections.ArrayList
-    Private agin As System.Collections.ArrayList
-    Private agio As System.Collections.ArrayList
-    Private agip As System.Collections.ArrayList
-    Private agiq As System.Collections.ArrayList
-    Private agir As System.Collections.ArrayList
-    Private agis As System.Collections.ArrayList
-    Private agit As System.Collections.ArrayList
-    Private agiu As System.Collections.ArrayList
-    Private agiv As System.Collections.ArrayList
-    Private agiw As System.Collections.ArrayList
-    Private agix As System.Collections.ArrayList
-    Private agiy As System.Collections.ArrayList
-    Private agiz As System.Collections.ArrayList
-    Private agja As System.Collections.ArrayList
-    Private agjb As System.Collections.ArrayList
-    Private agjc As System.Collections.ArrayList
-    Private agjd As System.Collections.ArrayList
-    Private agje As System.Collections.ArrayList
-    Private agjf As System.Collections.ArrayList
-    Private agjg As System.Collections.ArrayList
-    Private agjh As System.Collections.ArrayList
+    Private al판매메뉴 As System.Collections.ArrayList
+    Private al고객메뉴 As System.Collections.ArrayList
+    Private al재고메뉴 As System.Collections.ArrayList
+    Private al원장메뉴 As System.Collections.ArrayList
+    Private al어음메뉴 As System.Collections.ArrayList
+    Private al기타메뉴 As System.Collections.ArrayList
+    Private al거래명세표메뉴 As System.Collections.ArrayList
+    Private al전표입력메뉴 As System.Collections.ArrayList
+    Private al세금계산서메뉴 As System.Collections.ArrayList
+    Private al판매현황메뉴 As System.Collections.ArrayList
+    Private al순위표메뉴 As System.Collections.ArrayList
+    Private al일보월보메뉴 As System.Collections.ArrayList
+    Private al회계장부메뉴 As System.Collections.ArrayList
+    Private al영업실적메뉴 As System.Collections.ArrayList
+    Private al영업원장메뉴 As System.Collections.ArrayList
+    Private al라벨메뉴 As System.Collections.ArrayList
+    Private al재고보고서메뉴 As System.Collections.ArrayList
+    Private al재고조사서메뉴 As System.Collections.ArrayList
+    Private al소요량메뉴 As System.Collections.ArrayList
+    Private al지점메뉴 As System.Collections.ArrayList
+    Private al복수거래원장메뉴 As System.Collections.ArrayList
+    Private al부가세원장메뉴 As System.Collections.ArrayList
+    Private al발주관리메뉴 As System.Collections.ArrayList
+    Private al수주관리메뉴 As System.Collections.ArrayList
+    Private al환경설정메뉴 As System.Collections.ArrayList
     ''' <summary>
     ''' An ArrayList grows its capacity by doubling when full, so Add does not fail for lack of room
     ''' in normal use. Count, not Capacity, gives the number of elements actually stored, and it
     ''' starts at 0 after New.
     ''' </summary>
-    Private agji As System.Collections.ArrayList
+    Private al파일메뉴 As System.Collections.ArrayList
 
 End Class
