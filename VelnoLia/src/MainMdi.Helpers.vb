@@ -1,15 +1,15 @@
 Partial Class MainMdi
     ''' <summary>
     ''' Mouse-down on a favourite icon: remembers the grab point (n잡기위치X, n잡기위치Y) and the icon's tag
-    ''' (n끄는아이콘태그, and aftt for the rename/delete commands); a left press arms the drag (aftj) that
+    ''' (n끄는아이콘태그, and n선택아이콘태그 for the rename/delete commands); a left press arms the drag (is끌기준비) that
     ''' F즐겨찾기아이콘_MouseMove starts on the next movement and F즐겨찾기아이콘_MouseUp ends.
     ''' </summary>
     Private Sub Me_즐겨찾기_mousedown_fontup(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         n잡기위치X = e.X
         n잡기위치Y = e.Y
         n끄는아이콘태그 = CInt(DirectCast(sender, System.Windows.Forms.Button).Tag)
-        aftt = n끄는아이콘태그
-        aftj = (e.Button = System.Windows.Forms.MouseButtons.Left) AndAlso ctm즐겨찾기이동잠금.Checked = False
+        n선택아이콘태그 = n끄는아이콘태그
+        is끌기준비 = (e.Button = System.Windows.Forms.MouseButtons.Left) AndAlso ctm즐겨찾기이동잠금.Checked = False
     End Sub
 
     ''' <summary>Lays the icon titles out again under the current title settings.</summary>

@@ -19,7 +19,7 @@ Imports System.Runtime.CompilerServices
 Partial Public Class MainMdi
     Inherits System.Windows.Forms.Form
 
-    Private aftj As Boolean
+    Private is끌기준비 As Boolean
 
 
     ''' <summary>
@@ -102,7 +102,7 @@ Partial Public Class MainMdi
 
         F즐겨찾기제목배치()
     End Sub
-    Private aftk As Boolean
+    Private is다른아이콘위 As Boolean
 
     ''' <summary>
     ''' Click handler for an icon button: the menu number comes from the button's Tag. Tag -1 opens
@@ -113,9 +113,9 @@ Partial Public Class MainMdi
         If DrCode(14428) Then Exit Sub
 
 
-        ' aftk is still set when the last drag movement ended over another icon, so the click that
+        ' is다른아이콘위 is still set when the last drag movement ended over another icon, so the click that
         ' ends a drag does not also launch the menu.
-        If aftk = True Then Exit Sub
+        If is다른아이콘위 = True Then Exit Sub
 
 
         Dim 번호 As Integer
@@ -156,13 +156,13 @@ Partial Public Class MainMdi
     ''' </summary>
     Private aftm As System.Collections.ArrayList
 
-    Private aftn As Boolean
+    Private is끌기중 As Boolean
 
 
     ''' <summary>
     ''' Drag handler that moves the sender so the grab point (n잡기위치X, n잡기위치Y) stays under the cursor. It
     ''' then looks for the first other icon under the pointer, shades it LightGray, and records its
-    ''' tag in afts as the drop target.
+    ''' tag in n놓을아이콘태그 as the drop target.
     ''' </summary>
     Private Sub F즐겨찾기아이콘_MouseMove(ByVal a As System.Object, ByVal b As System.Windows.Forms.MouseEventArgs) '최대창 아이콘 이동
         Dim i As Integer
@@ -175,14 +175,14 @@ Partial Public Class MainMdi
 
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
 
-        ' Reset on every move so aftk reflects only the latest pointer position.
-        aftk = False
+        ' Reset on every move so is다른아이콘위 reflects only the latest pointer position.
+        is다른아이콘위 = False
 
-        ' aftj set by a mouse-down arms dragging on the first movement that follows.
-        If aftj = True Then aftn = True
+        ' is끌기준비 set by a mouse-down arms dragging on the first movement that follows.
+        If is끌기준비 = True Then is끌기중 = True
 
 
-        If aftn = True Then
+        If is끌기중 = True Then
             a.Location = New Point((a.Location.X + b.X) - n잡기위치X, (a.Location.Y + b.Y) - n잡기위치Y)
 
             Me.Refresh()
@@ -202,7 +202,7 @@ Partial Public Class MainMdi
 
 
             ' -1 means no target was found; F즐겨찾기아이콘_MouseUp then moves the dragged entry to the end.
-            afts = -1
+            n놓을아이콘태그 = -1
 
 
             For i = 0 To al즐겨찾기아이콘쪽번호.Count - 1
@@ -217,9 +217,9 @@ Partial Public Class MainMdi
 
                         '아이콘 영역표시
                         p즐겨찾기메뉴버튼(i).BackColor = Color.LightGray
-                        afts = p즐겨찾기메뉴버튼(i).Tag
+                        n놓을아이콘태그 = p즐겨찾기메뉴버튼(i).Tag
 
-                        aftk = True
+                        is다른아이콘위 = True
 
                         Exit For
                     End If
@@ -245,27 +245,27 @@ Partial Public Class MainMdi
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
 
 
-        aftn = False
-        aftj = False
+        is끌기중 = False
+        is끌기준비 = False
 
         For i = 0 To p즐겨찾기메뉴버튼.Length - 1
             p즐겨찾기메뉴버튼(i).Visible = False
         Next
 
-        If aftk = True Then '즐겨찾기 메뉴간 이동 합치기
+        If is다른아이콘위 = True Then '즐겨찾기 메뉴간 이동 합치기
 
             Dim 문자10, 문자3, 현재10 As String
             Dim ls As Integer
 
             현재10 = x즐겨찾기목록
 
-            문자10 = drSTR(afts, 3)
+            문자10 = drSTR(n놓을아이콘태그, 3)
             문자3 = drSTR(n끄는아이콘태그, 3)
 
 
-            ' afts is also -1 when the target is the icon tagged -1 (the weather button in F즐겨찾기아이콘_Click),
+            ' n놓을아이콘태그 is also -1 when the target is the icon tagged -1 (the weather button in F즐겨찾기아이콘_Click),
             ' so dropping there appends as well.
-            If afts = -1 Then
+            If n놓을아이콘태그 = -1 Then
 
                 현재10 = STRT(현재10, 문자3, "")
                 현재10 = 현재10 & 문자3
@@ -311,21 +311,21 @@ Partial Public Class MainMdi
     Private n잡기위치X, n잡기위치Y, n끄는아이콘태그 As Integer
 
     Private Sub afxw(ByVal a As System.Object, ByVal b As System.EventArgs)
-        ' Layout is redone only once afud is set.
-        If afud Then F즐겨찾기제목배치()
+        ' Layout is redone only once is지역목록완료 is set.
+        If is지역목록완료 Then F즐겨찾기제목배치()
     End Sub
 
     Private Sub Splitter1_SplitterMoved(ByVal a As System.Object, ByVal b As System.Windows.Forms.SplitterEventArgs) Handles Splitter1.SplitterMoved
-        If afud Then F즐겨찾기제목배치()
+        If is지역목록완료 Then F즐겨찾기제목배치()
     End Sub
 
 
 
     ''' <summary>
-    ''' afts is the drop target's tag during a drag; aftt is the icon that the rename and delete
+    ''' n놓을아이콘태그 is the drop target's tag during a drag; n선택아이콘태그 is the icon that the rename and delete
     ''' commands act on.
     ''' </summary>
-    Private afts, aftt As Integer
+    Private n놓을아이콘태그, n선택아이콘태그 As Integer
 
 
 
@@ -335,7 +335,7 @@ Partial Public Class MainMdi
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
 
 
-        즐겨찾기 = STRT(x즐겨찾기목록, drSTR(aftt, 3), "")
+        즐겨찾기 = STRT(x즐겨찾기목록, drSTR(n선택아이콘태그, 3), "")
 
         즐겨찾기 = StrIF(즐겨찾기.Length = 0, DrCode(2749868), 즐겨찾기)
 
@@ -351,19 +351,19 @@ Partial Public Class MainMdi
     ''' <summary>
     ''' Renames one icon by asking for a new name, which starts as the current one. It then rewrites
     ''' the whole name setting: every name in al전체메뉴 order, each followed by a DrCode suffix, with
-    ''' only entry aftt replaced.
+    ''' only entry n선택아이콘태그 replaced.
     ''' </summary>
     Private Sub ctm즐겨찾기아이콘이름변경_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles ctm즐겨찾기아이콘이름변경.Click
         If Not DrCode(14444) Then Exit Sub
 
         If ctm즐겨찾기이동잠금.Checked = True Then Exit Sub
 
-        If aftt < 0 Then Exit Sub
+        If n선택아이콘태그 < 0 Then Exit Sub
 
         Dim sx, 새이름 As String
         Dim i As Integer
 
-        새이름 = aftx(aftt)
+        새이름 = aftx(n선택아이콘태그)
 
         새이름 = InputBox(DrCode(2749874), 새이름, 새이름)
 
@@ -374,7 +374,7 @@ Partial Public Class MainMdi
 
         sx = ""
         For i = 0 To al전체메뉴.Length - 1
-            If i = aftt Then
+            If i = n선택아이콘태그 Then
                 sx = sx & 새이름 & DrCode(2749914)
             Else
                 sx = sx & aftx(i) & DrCode(2749920)

@@ -5,11 +5,11 @@ Partial Public Class MainMdi
 
 #Region "클래스변수 인스턴스화- 게층별(Layer)메뉴구축 클래스"
     ''' <summary>
-    ''' afsy holds the settings string read in 환경읽기, which is parsed by 1-based character position;
-    ''' afsz holds the favourites text read in 환경복구; aftb stands in for an empty favourites string
+    ''' c환경설정값 holds the settings string read in 환경읽기, which is parsed by 1-based character position;
+    ''' c즐겨찾기설정 holds the favourites text read in 환경복구; aftb stands in for an empty favourites string
     ''' in F즐겨찾기생성.
     ''' </summary>
-    Dim afsy, afsz, afta, aftb As String
+    Dim c환경설정값, c즐겨찾기설정, afta, aftb As String
     Dim aftg As String
     ''' <summary>
     ''' Indexed by a numeric setting in 환경읽기 to pick the key for the settings string, so that
@@ -235,8 +235,8 @@ Partial Public Class MainMdi
         fp즐겨찾기.ContextMenu = ct즐겨찾기제거
         ' The favourites string is read using aftg and aftb, and F즐겨찾기생성 both rebuilds the grid
         ' from it and saves the result.
-        afsz = util.cfgRead(aftg, aftb, "") '과거이력
-        F즐겨찾기생성(afsz)
+        c즐겨찾기설정 = util.cfgRead(aftg, aftb, "") '과거이력
+        F즐겨찾기생성(c즐겨찾기설정)
         bt즐겨찾기이동끝.Text = AppCommonStrings.Decoder.GetString(2745402)
 
         ' The number is the current year minus 1990, so it rises by one each year, followed by a
@@ -263,10 +263,10 @@ Partial Public Class MainMdi
         ' A numeric setting indexes afth to pick the key, and the string read with it encodes
         ' options by position: 1 for menus, 2 to 4 for flags, 5 for favourites icons, 6 to 8 for
         ' panel width, 27 for maximized start, 28 and above for host-only options.
-        afsy = util.cfgRead(afth(Convert.ToInt32(util.cfg숫자(AppCommonStrings.Decoder.GetString(2745666), AppCommonStrings.Decoder.GetString(2745682), ""))), "", "") '기본
+        c환경설정값 = util.cfgRead(afth(Convert.ToInt32(util.cfg숫자(AppCommonStrings.Decoder.GetString(2745666), AppCommonStrings.Decoder.GetString(2745682), ""))), "", "") '기본
         ' Three recognised first characters choose which of the two menus is shown; any other
         ' value, including an empty string, shows both.
-        Select Case util.SUBS(afsy, 1, 1)
+        Select Case util.SUBS(c환경설정값, 1, 1)
             Case AppCommonStrings.Decoder.GetString(2745688)
                 ctm아이콘메뉴.Checked = True
                 ctm즐겨찾기메뉴표시.Checked = False
@@ -281,19 +281,19 @@ Partial Public Class MainMdi
                 ctm즐겨찾기메뉴표시.Checked = True
         End Select
 
-        ctm메인메뉴간단표시.Checked = util.BooIF(util.SUBS(afsy, 2, 1) = AppCommonStrings.Decoder.GetString(2745706), True, False)
-        ctm메인화면항상보이기.Checked = util.BooIF(util.SUBS(afsy, 3, 1) = AppCommonStrings.Decoder.GetString(2745712), True, False)
-        ctm메인화면최대최소화방지.Checked = util.BooIF(util.SUBS(afsy, 4, 1) = AppCommonStrings.Decoder.GetString(2745718), True, False)
+        ctm메인메뉴간단표시.Checked = util.BooIF(util.SUBS(c환경설정값, 2, 1) = AppCommonStrings.Decoder.GetString(2745706), True, False)
+        ctm메인화면항상보이기.Checked = util.BooIF(util.SUBS(c환경설정값, 3, 1) = AppCommonStrings.Decoder.GetString(2745712), True, False)
+        ctm메인화면최대최소화방지.Checked = util.BooIF(util.SUBS(c환경설정값, 4, 1) = AppCommonStrings.Decoder.GetString(2745718), True, False)
         ' This and the later single-flag checks only ever switch an item on, so an item already
         ' checked stays checked whatever the string holds.
-        If util.SUBS(afsy, 5, 1) <> AppCommonStrings.Decoder.GetString(2745724) Then
+        If util.SUBS(c환경설정값, 5, 1) <> AppCommonStrings.Decoder.GetString(2745724) Then
             ctm즐겨찾기아이콘표시.Checked = True
         End If
         ' Characters 6 to 8 give the panel width, so "209" sets a width of 209.
-        pn내비.Width = CInt(util.drVAL(util.SUBS(afsy, 6, 3), True))
+        pn내비.Width = CInt(util.drVAL(util.SUBS(c환경설정값, 6, 3), True))
 
         ' When this numeric setting is 0, both menus are forced on and the width is reset to 209,
-        ' overriding what afsy set above.
+        ' overriding what c환경설정값 set above.
         If util.cfg숫자(AppCommonStrings.Decoder.GetString(2745730), AppCommonStrings.Decoder.GetString(2745752), "") = 0 Then ctm아이콘메뉴.Checked = True : ctm즐겨찾기메뉴표시.Checked = True : pn내비.Width = 209
 
         ' Values 1 to 3 check the matching background colour item, and any other value checks item
@@ -315,7 +315,7 @@ Partial Public Class MainMdi
 
         ToolStrip엄마.Visible = ctm아이콘메뉴.Checked
 
-        If util.SUBS(afsy, 27, 1) = AppCommonStrings.Decoder.GetString(2745786) Then '//// 최대로 시작 
+        If util.SUBS(c환경설정값, 27, 1) = AppCommonStrings.Decoder.GetString(2745786) Then '//// 최대로 시작 
             ctm최대화면으로시작.Checked = True
         End If
 
@@ -324,10 +324,10 @@ Partial Public Class MainMdi
         ' config.is호스트OK is true, and o날씨 is created only here.
         If config.is호스트OK Then
 
-            If util.SUBS(afsy, 28, 1) <> AppCommonStrings.Decoder.GetString(2745792) Then
+            If util.SUBS(c환경설정값, 28, 1) <> AppCommonStrings.Decoder.GetString(2745792) Then
                 ctm날씨정보표시.Checked = True
             End If
-            Dim s지역 As String = util.SUBS(afsy, 29, 3)
+            Dim s지역 As String = util.SUBS(c환경설정값, 29, 3)
             ' Three characters give the region index, so "012" gives 12, while a negative result
             ' is stored as 0.
             If util.drVAL(s지역, True) < 0 Then
@@ -337,16 +337,16 @@ Partial Public Class MainMdi
             End If
             ' If character 32 is one of two recognised values it decides the option directly;
             ' otherwise a numeric setting of exactly 2 turns it on.
-            Select Case util.SUBS(afsy, 32, 1)
+            Select Case util.SUBS(c환경설정값, 32, 1)
                 Case AppCommonStrings.Decoder.GetString(2745798), AppCommonStrings.Decoder.GetString(2745804)
-                    ctm아이콘메뉴필수항목만.Checked = util.BooIF(util.SUBS(afsy, 32, 1) = AppCommonStrings.Decoder.GetString(2745810), True, False)
+                    ctm아이콘메뉴필수항목만.Checked = util.BooIF(util.SUBS(c환경설정값, 32, 1) = AppCommonStrings.Decoder.GetString(2745810), True, False)
                 Case Else
                     If util.cfg숫자(AppCommonStrings.Decoder.GetString(2745816), AppCommonStrings.Decoder.GetString(2745832), "") = 2 Then ctm아이콘메뉴필수항목만.Checked = True Else ctm아이콘메뉴필수항목만.Checked = False
             End Select
-            If util.SUBS(afsy, 33, 1) <> AppCommonStrings.Decoder.GetString(2745838) Then
+            If util.SUBS(c환경설정값, 33, 1) <> AppCommonStrings.Decoder.GetString(2745838) Then
                 ctm환율정보표시.Checked = True
             End If
-            If util.SUBS(afsy, 35, 1) = AppCommonStrings.Decoder.GetString(2745844) Then ' 이동잠금
+            If util.SUBS(c환경설정값, 35, 1) = AppCommonStrings.Decoder.GetString(2745844) Then ' 이동잠금
                 ctm즐겨찾기이동잠금.Checked = True
             End If
             o날씨 = New CWeather

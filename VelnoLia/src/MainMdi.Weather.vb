@@ -188,9 +188,9 @@ Partial Public Class MainMdi
         End If
     End Sub
     Private Sub cb지역_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb지역.SelectedIndexChanged
-        ' While afud is False (F지역초기화 is filling the list), selection changes are ignored, so index지역 and the weather
+        ' While is지역목록완료 is False (F지역초기화 is filling the list), selection changes are ignored, so index지역 and the weather
         ' display update only once the flag is True.
-        If afud = False Then Exit Sub
+        If is지역목록완료 = False Then Exit Sub
         index지역 = cb지역.SelectedIndex
         Me.read현재날씨(True)
     End Sub

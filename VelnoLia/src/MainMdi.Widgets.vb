@@ -15,7 +15,7 @@ Partial Public Class MainMdi
     ''' Cleared while F지역초기화 fills cb지역 and set back to True afterwards, so code that reads it can
     ''' tell when the list is being filled.
     ''' </summary>
-    Private afud As Boolean
+    Private is지역목록완료 As Boolean
     ''' <summary>
     ''' Schedule table. Its DefaultView gets a new RowFilter and Sort each time a date is shown, so
     ''' the view keeps the last date's filter between calls.
@@ -247,9 +247,9 @@ Partial Public Class MainMdi
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(14376) Then
             '날씨
             If cb지역.Items.Count < 10 Then
-                afud = False
+                is지역목록완료 = False
                 o날씨.F지역초기화(cb지역, index지역)
-                afud = True
+                is지역목록완료 = True
             End If
             Dim ii As Integer
             bt날씨.Text = o날씨.p현재날씨
