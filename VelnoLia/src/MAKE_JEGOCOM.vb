@@ -81,16 +81,16 @@ Public Class MAKE_JEGOCOM
     Public gum As Decimal
     Public vat As Decimal
     '//바로 위 계산값.
-    Private agld As Integer
+    Private n품목행 As Integer
     ''' <summary>
     ''' Holds the latest Q원가 result only until it is passed to ITEMMARG on the following line.
     ''' </summary>
-    Private agle As Decimal
+    Private d원가 As Decimal
     ''' <summary>
-    ''' Cache of the 오류조회코드 column text, filled once by aglg. Rows added or reordered afterwards are
+    ''' Cache of the 오류조회코드 column text, filled once by F품목행찾기. Rows added or reordered afterwards are
     ''' not seen.
     ''' </summary>
-    Private aglf As New ArrayList
+    Private al오류조회코드 As New ArrayList
 
 
 
@@ -106,7 +106,7 @@ Public Class MAKE_JEGOCOM
         Dim ahbdayok As Boolean = ddate >= MDAY1 And ddate <= MDAY2
 
         '//오류조회코드로 해당재고를 찾는다.
-        agld = aglg(itemcode)
+        n품목행 = F품목행찾기(itemcode)
 
         ' Period test, e.g. ddate equal to MDAY1 or MDAY2 counts as inside, because both
         ' comparisons are inclusive.
@@ -114,29 +114,29 @@ Public Class MAKE_JEGOCOM
 
             '//수불외의 증감사항(창고이동, 수불작업)
 
-            If agld <> -1 Then
+            If n품목행 <> -1 Then
                 ' Only kinds 1 and 3 are split by the sign of ea2. A negative ea2 of -4 adds 4 to
                 ' 창고출고, so both columns stay non-negative totals.
                 If (kind = 1 Or kind = 3) And ea2 >= 0 Then
-                    c = f.fpS.Cells(agld, f.pos("창고입고", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("창고입고", True, True))
                     c.Value = c.Value + ea2
                 ElseIf (kind = 1 Or kind = 3) And ea2 < 0 Then
-                    c = f.fpS.Cells(agld, f.pos("창고출고", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("창고출고", True, True))
                     c.Value = c.Value + ABS(ea2)
                 End If
             End If
 
             '//창고반품
-            If agld > -1 Then
+            If n품목행 > -1 Then
                 Select Case kind
                     ' Adds the signed ea2, so kinds 1 and 3 are counted here as well as in 창고입고 or
                     ' 창고출고 above. A negative ea2 lowers the column.
                     Case 1, 3, 17, 98, 99
-                        c = f.fpS.Cells(agld, f.pos("창고반품입고", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("창고반품입고", True, True))
                         c.Value = c.Value + ea2
 
                     Case 2, 4, 15, 16, 18, 10
-                        c = f.fpS.Cells(agld, f.pos("창고반품출고", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("창고반품출고", True, True))
                         c.Value = c.Value + ea2
 
                 End Select
@@ -144,14 +144,14 @@ Public Class MAKE_JEGOCOM
         End If
 
 
-        If agld <> -1 Then
+        If n품목행 <> -1 Then
             ' Kind 99 adds ea to 매입금액 only within the period, but to 매입수량 on every call.
             If kind = 99 Then
                 If ahbdayok Then
-                    c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입금액", True, True))
                     c.Value = c.Value + ea
                 End If
-                c = f.fpS.Cells(agld, f.pos("매입수량", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("매입수량", True, True))
                 c.Value = c.Value + ea
 
             ElseIf (kind = 1 Or kind = 3) And ea >= 0 Then
@@ -160,26 +160,26 @@ Public Class MAKE_JEGOCOM
                     ' For cfgFWORK = 20 the cell is assigned the nJI_UP result computed from the
                     ' current 입고금액, overwriting the previous 입고수량 instead of adding to it.
                     If cfgFWORK = 20 Then
-                        f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                        nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
+                        f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                        nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
 
                     Else
-                        c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                         c.Value = c.Value + ea
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("매입부가세", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입부가세", True, True))
                     c.Value = c.Value + PANVAT(gum, vat)
 
-                    c = f.fpS.Cells(agld, f.pos("매입세액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입세액", True, True))
                     c.Value = c.Value + vat
 
                     ' Q원가 runs only when profit is requested, so its cost is skipped on ordinary
                     ' balance runs.
                     If is이익계산 Then
-                        agle = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
-                        c = f.fpS.Cells(agld, f.pos("이익금액", True, True))
-                        c.Value = c.Value + ITEMMARG(itemcode, price, agle, ea)
+                        d원가 = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
+                        c = f.fpS.Cells(n품목행, f.pos("이익금액", True, True))
+                        c.Value = c.Value + ITEMMARG(itemcode, price, d원가, ea)
                     End If
                 End If
 
@@ -188,10 +188,10 @@ Public Class MAKE_JEGOCOM
                 If cfgFWORK = 36 And ahbdayok Then Exit Sub
 
                 If cfgFWORK = 20 Then
-                    f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                    nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ea, "입고단가")
+                    f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                    nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ea, "입고단가")
                 Else
-                    c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -202,42 +202,42 @@ Public Class MAKE_JEGOCOM
                     ' 매입금액 and profit columns.
                     If svBANIB <> 1 Then
                         If cfgFWORK = 31 Then
-                            c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                             ' cfgFWORK = 31 subtracts the magnitude, while the default path adds
                             ' it, so the same line moves 입고금액 in opposite directions depending on
                             ' configuration.
                             c.Value = c.Value - ABS(ea)
 
                         ElseIf cfgFWORK = 20 Then
-                            f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                             nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
+                            f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                             nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
 
                         Else
-                            c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                             c.Value = c.Value + ABS(ea)
                         End If
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("매입부가세", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입부가세", True, True))
                     ' Taking ABS before subtracting lowers 매입부가세 by the same amount whatever the
                     ' sign PANVAT returns.
                     c.Value = c.Value - ABS(PANVAT(gum, vat))
 
-                    c = f.fpS.Cells(agld, f.pos("매입세액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입세액", True, True))
                     c.Value = c.Value + vat
 
-                    c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입금액", True, True))
                     c.Value = c.Value + ABS(PANVAT(gum, vat))
 
                     '//이익계산
                     If is이익계산 And svBANIB_SUN = 0 Then
                         ' The profit reversal for outgoing lines also needs svBANIB_SUN = 0.
                         ' Otherwise no margin is taken off.
-                        agle = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
-                        c = f.fpS.Cells(agld, f.pos("이익금액", True, True))
+                        d원가 = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
+                        c = f.fpS.Cells(n품목행, f.pos("이익금액", True, True))
                         ' Subtracts the margin, the mirror of the addition made for positive kind
                         ' 1/3 lines.
-                        c.Value = c.Value - ITEMMARG(itemcode, price, agle, ea)
+                        c.Value = c.Value - ITEMMARG(itemcode, price, d원가, ea)
                     End If
                 End If
 
@@ -247,13 +247,13 @@ Public Class MAKE_JEGOCOM
                     If cfgFWORK = 36 And ahbdayok Then Exit Sub
 
                     If cfgFWORK = 31 Then
-                        c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                         c.Value = c.Value - ABS(ea)
                     ElseIf cfgFWORK = 20 Then
-                        f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                        nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
+                        f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                        nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
                     Else
-                        c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                         c.Value = c.Value + ABS(ea)
                     End If
                 End If
@@ -265,26 +265,26 @@ Public Class MAKE_JEGOCOM
                 ' again in the all-time step unless cfgFWORK = 36 exits first.
                 If ahbdayok Then
                     If cfgFWORK = 20 Then
-                        f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                        nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ea, "입고단가")
+                        f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                        nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ea, "입고단가")
                     Else
 
-                        c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                         c.Value = c.Value + ea
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("매입부가세", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입부가세", True, True))
                     c.Value = c.Value + PANVAT(gum, vat)
 
-                    c = f.fpS.Cells(agld, f.pos("매입세액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입세액", True, True))
                     c.Value = c.Value + ea
 
                     If cfgFWORK = 20 Then
                         ' Same assignment pattern as 입고수량, but driven by 매입금액 and tagged 매입단가.
-                        f.fpS.Cells(agld, f.pos("매입수량", True, True)).Value = _
-                        nJI_UP(f.fpS.Cells(agld, f.pos("매입금액", True, True)).Value, ea, "매입단가")
+                        f.fpS.Cells(n품목행, f.pos("매입수량", True, True)).Value = _
+                        nJI_UP(f.fpS.Cells(n품목행, f.pos("매입금액", True, True)).Value, ea, "매입단가")
                     Else
-                        c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입금액", True, True))
                         c.Value = c.Value + ea
                     End If
                 End If
@@ -292,11 +292,11 @@ Public Class MAKE_JEGOCOM
                 If cfgFWORK = 36 And ahbdayok Then Exit Sub
 
                 If cfgFWORK = 20 Then
-                    f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                    nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ea, "입고단가")
+                    f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                    nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ea, "입고단가")
                 Else
 
-                    c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -307,29 +307,29 @@ Public Class MAKE_JEGOCOM
                 ' and 매입금액.
                 If ahbdayok Then
                     If cfgFWORK = 20 Then
-                        f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                        nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
+                        f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                        nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
                     Else
-                        c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                         c.Value = c.Value + ABS(ea)
                     End If
 
 
-                    c = f.fpS.Cells(agld, f.pos("매입부가세", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입부가세", True, True))
                     c.Value = c.Value + PANVAT(gum, vat)
 
-                    c = f.fpS.Cells(agld, f.pos("매입세액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입세액", True, True))
                     c.Value = c.Value + ea
 
                     If cfgFWORK = 20 Then
-                        f.fpS.Cells(agld, f.pos("매입수량", True, True)).Value = _
-                        nJI_UP(f.fpS.Cells(agld, f.pos("매입금액", True, True)).Value, ea, "매입단가")
+                        f.fpS.Cells(n품목행, f.pos("매입수량", True, True)).Value = _
+                        nJI_UP(f.fpS.Cells(n품목행, f.pos("매입금액", True, True)).Value, ea, "매입단가")
                     Else
-                        c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입금액", True, True))
                         c.Value = c.Value + ea
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("매입부가세", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입부가세", True, True))
                     ' Second addition to 매입부가세 in this branch, this time of the magnitude, so that
                     ' column moves twice for one line.
                     c.Value += ABS(PANVAT(gum, vat))
@@ -338,10 +338,10 @@ Public Class MAKE_JEGOCOM
                 If cfgFWORK = 36 And ahbdayok Then Exit Sub
 
                 If cfgFWORK = 20 Then
-                    f.fpS.Cells(agld, f.pos("입고수량", True, True)).Value = _
-                    nJI_UP(f.fpS.Cells(agld, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
+                    f.fpS.Cells(n품목행, f.pos("입고수량", True, True)).Value = _
+                    nJI_UP(f.fpS.Cells(n품목행, f.pos("입고금액", True, True)).Value, ABS(ea), "입고단가")
                 Else
-                    c = f.fpS.Cells(agld, f.pos("입고금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("입고금액", True, True))
                     c.Value = c.Value + ABS(ea)
                 End If
 
@@ -352,22 +352,22 @@ Public Class MAKE_JEGOCOM
                 ' the period, amount on every call.
                 If ahbdayok Then
 
-                    c = f.fpS.Cells(agld, f.pos("입고이월수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("입고이월수량", True, True))
                     c.Value = c.Value + ea
                 End If
 
-                c = f.fpS.Cells(agld, f.pos("입고이월금액", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("입고이월금액", True, True))
                 c.Value = c.Value + ea
                 '//출고이월
 
             ElseIf kind = 18 Then
 
                 If ahbdayok Then
-                    c = f.fpS.Cells(agld, f.pos("출고이월수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("출고이월수량", True, True))
                     c.Value = c.Value + ea
                 End If
 
-                c = f.fpS.Cells(agld, f.pos("출고이월금액", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("출고이월금액", True, True))
                 c.Value = c.Value + ea
                 '//출고
 
@@ -376,10 +376,10 @@ Public Class MAKE_JEGOCOM
                 ' below moves it by the opposite sign.
                 If ahbdayok Then
                     If cfgFWORK = 20 Then
-                        f.fpS.Cells(agld, f.pos("출고수량", True, True)).Value = _
-                        nJI_UP(f.fpS.Cells(agld, f.pos("출고금액", True, True)).Value, ea, "출고단가")
+                        f.fpS.Cells(n품목행, f.pos("출고수량", True, True)).Value = _
+                        nJI_UP(f.fpS.Cells(n품목행, f.pos("출고금액", True, True)).Value, ea, "출고단가")
                     Else
-                        c = f.fpS.Cells(agld, f.pos("출고금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("출고금액", True, True))
                         c.Value = c.Value - ea
                     End If
                 End If
@@ -387,10 +387,10 @@ Public Class MAKE_JEGOCOM
                 If cfgFWORK = 36 And ahbdayok Then Exit Sub
 
                 If cfgFWORK = 20 Then
-                    f.fpS.Cells(agld, f.pos("출고수량", True, True)).Value = _
-                    nJI_UP(f.fpS.Cells(agld, f.pos("출고금액", True, True)).Value, ea, "출고단가")
+                    f.fpS.Cells(n품목행, f.pos("출고수량", True, True)).Value = _
+                    nJI_UP(f.fpS.Cells(n품목행, f.pos("출고금액", True, True)).Value, ea, "출고단가")
                 Else
-                    c = f.fpS.Cells(agld, f.pos("출고금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("출고금액", True, True))
                     ' Subtracting the negation adds ea. For ea = 5 the cell grows by 5 here after
                     ' the in-period step removed 5, unless cfgFWORK = 36 exited first.
                     c.Value = c.Value - (-ea)
@@ -403,11 +403,11 @@ Public Class MAKE_JEGOCOM
                 ' the period. When svJEJO_IB = 1 they also add PANVAT to the return amount.
                 If ahbdayok Then
 
-                    c = f.fpS.Cells(agld, f.pos("매입반품수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입반품수량", True, True))
                     c.Value = c.Value + ea
 
                     If svJEJO_IB = 1 Then
-                        c = f.fpS.Cells(agld, f.pos("매입반품금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입반품금액", True, True))
                         c.Value = c.Value + PANVAT(gum, vat)
                     End If
 
@@ -415,56 +415,56 @@ Public Class MAKE_JEGOCOM
 
                 ' Runs regardless of period and of cfgFWORK, since kinds 15 and 16 have no
                 ' cfgFWORK = 36 exit.
-                c = f.fpS.Cells(agld, f.pos("매입반품금액", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("매입반품금액", True, True))
                 c.Value = c.Value + ea
 
             ElseIf kind = 16 Then
 
                 If ahbdayok Then
 
-                    c = f.fpS.Cells(agld, f.pos("매출반품수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출반품수량", True, True))
                     c.Value = c.Value + ea
 
                     If svJEJO_IB = 1 Then
-                        c = f.fpS.Cells(agld, f.pos("매출반품금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출반품금액", True, True))
                         c.Value = c.Value + PANVAT(gum, vat)
                     End If
 
                 End If
-                c = f.fpS.Cells(agld, f.pos("매출반품금액", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("매출반품금액", True, True))
                 c.Value = c.Value + ea
             ElseIf (kind = 24 Or kind = 25) And cfgFWORK = 31 Then
                 '//24: 세금계산서, 25: 계산서
                 If ahbdayok Then
                     ' Kinds 24 and 25 are handled only when cfgFWORK = 31; under any other setting
                     ' they fall through and change nothing.
-                    c = f.fpS.Cells(agld, f.pos("매출반품금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출반품금액", True, True))
                     c.Value = c.Value - ea
 
                     ' Only kind 24 moves the PANVAT amount out of 부가세 and into 세금, leaving their
                     ' sum unchanged.
                     If kind = 24 Then
                         '//세금계산서 부가세 조정
-                        c = f.fpS.Cells(agld, f.pos("부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("부가세", True, True))
                         c.Value = c.Value - PANVAT(gum, vat)
 
-                        c = f.fpS.Cells(agld, f.pos("세금", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("세금", True, True))
                         c.Value = c.Value + PANVAT(gum, vat)
                     End If
                 End If
 
-                c = f.fpS.Cells(agld, f.pos("매출금액", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("매출금액", True, True))
                 c.Value = c.Value - ea
 
             ElseIf kind = 13 Then
                 ' Kinds 13 and 21 change only in-period quantities and have no all-time column.
                 If ahbdayok Then
-                    c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                     c.Value = c.Value + ea
                 End If
             ElseIf kind = 21 Then
                 If ahbdayok Then
-                    c = f.fpS.Cells(agld, f.pos("매입수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입수량", True, True))
                     c.Value = c.Value + ea
                 End If
             End If
@@ -483,55 +483,55 @@ Public Class MAKE_JEGOCOM
         Dim ahbdayok As Boolean = ddate >= MDAY1 And ddate <= MDAY2
 
         '//오류조회코드로 해당재고를 찾는다.
-        agld = aglg(itemcode)
+        n품목행 = F품목행찾기(itemcode)
 
 
         '//수불외의 증감사항(창고이동, 수불작업)
         '//매출취소는 일단 넣어야'='
         If ahbdayok Then
-            If agld <> -1 Then
+            If n품목행 <> -1 Then
                 ' For kinds 19 and 22 the sign of ea2 picks the column. ea2 = -3 adds 3 to
                 ' 건별매입취소량.
                 If (kind = 19 Or kind = 22) And ea2 >= 0 Then
-                    c = f.fpS.Cells(agld, f.pos("건별매입수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("건별매입수량", True, True))
                     c.Value = c.Value + ea2
                 ElseIf (kind = 19 Or kind = 22) And ea2 < 0 Then
-                    c = f.fpS.Cells(agld, f.pos("건별매입취소량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("건별매입취소량", True, True))
                     c.Value = c.Value + ABS(ea2)
                 End If
             End If
 
-            If agld > -1 Then
+            If n품목행 > -1 Then
                 ' Signed ea2 is added, so kinds 19 and 22 also reach 창고매출수량 besides the columns
                 ' above.
                 Select Case kind
                     Case 18, 19, 22, 26, 98
-                        c = f.fpS.Cells(agld, f.pos("창고매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("창고매출수량", True, True))
                         c.Value = c.Value + ea2
 
                     Case 16, 17, 20, 23, 27
-                        c = f.fpS.Cells(agld, f.pos("창고매출취소량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("창고매출취소량", True, True))
                         c.Value = c.Value + ea2
 
                 End Select
             End If
         End If
 
-        If agld <> -1 Then
+        If n품목행 <> -1 Then
             ' Kind 98 moves ea from the 매입 columns to the 판매 columns: the 판매 column gains ea and
             ' the 매입 column loses it, in both period and all-time pairs.
             If kind = 98 Then
                 '//실행전교육작업인데 이년도에 작업?'='
                 If ASCAN(JIGARR, cust) > -1 Then
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("교육판매량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("교육판매량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("교육매입량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("교육매입량", True, True))
                         c.Value = c.Value - ea
                     End If
-                    c = f.fpS.Cells(agld, f.pos("교육원장판매", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("교육원장판매", True, True))
                     c.Value = c.Value + ea
-                    c = f.fpS.Cells(agld, f.pos("교육원장매입", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("교육원장매입", True, True))
                     c.Value = c.Value - ea
                 End If
 
@@ -541,22 +541,22 @@ Public Class MAKE_JEGOCOM
                 If ASCAN(JIGARR, cust) > -1 Then
 
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("매출취소수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출취소수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("판매부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("판매부가세", True, True))
                         c.Value = c.Value + gum
-                        c = f.fpS.Cells(agld, f.pos("매출부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출부가세", True, True))
                         c.Value = c.Value + PANVAT(gum, vat)
-                        c = f.fpS.Cells(agld, f.pos("매출세액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출세액", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("판매금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("판매금액", True, True))
                         c.Value = c.Value + ea
                     End If
-                    c = f.fpS.Cells(agld, f.pos("전산원판금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산원판금액", True, True))
                     c.Value = c.Value + ea
-                    c = f.fpS.Cells(agld, f.pos("매출금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출금액", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -566,24 +566,24 @@ Public Class MAKE_JEGOCOM
                     ' Inside the period, 매출금액 receives ea here and again just below in the
                     ' all-time step, so an in-period line moves it twice.
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("출고반품수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("출고반품수량", True, True))
                         c.Value = c.Value + ABS(ea)
-                        c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("반품부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("반품부가세", True, True))
                         c.Value = c.Value + gum
-                        c = f.fpS.Cells(agld, f.pos("매출부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출부가세", True, True))
                         c.Value = c.Value + PANVAT(gum, vat)
-                        c = f.fpS.Cells(agld, f.pos("매출세액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출세액", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("반품금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("반품금액", True, True))
                         c.Value = c.Value + ABS(PANVAT(gum, vat))
-                        c = f.fpS.Cells(agld, f.pos("매출금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출금액", True, True))
                         c.Value = c.Value + ea
                     End If
-                    c = f.fpS.Cells(agld, f.pos("전산원반금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산원반금액", True, True))
                     c.Value = c.Value + ABS(ea)
-                    c = f.fpS.Cells(agld, f.pos("매출금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출금액", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -593,17 +593,17 @@ Public Class MAKE_JEGOCOM
                 ' group rather than the customer.
                 If ASCAN(JIGARR, daeche) > -1 Then
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("매입에누리수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입에누리수량", True, True))
                         c.Value = c.Value + ea
 
                         If svJEJO_IB = 1 Then
-                            c = f.fpS.Cells(agld, f.pos("매입에누리금액", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("매입에누리금액", True, True))
                             c.Value = c.Value + PANVAT(gum, vat)
                         End If
 
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("매입에누리금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입에누리금액", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -614,19 +614,19 @@ Public Class MAKE_JEGOCOM
                 ' in-period line adds it twice.
                 If ASCAN(JIGARR, cust) > -1 Then
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("판매수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("판매수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매출부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출부가세", True, True))
                         c.Value = c.Value + gum
 
 
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("전산원판수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산원판수량", True, True))
                     c.Value = c.Value + ea
-                    c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -637,17 +637,17 @@ Public Class MAKE_JEGOCOM
                 ' return quantities.
                 If ASCAN(JIGARR, cust) > -1 Then
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("반품수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("반품수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                         c.Value = c.Value - ea
-                        c = f.fpS.Cells(agld, f.pos("반품부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("반품부가세", True, True))
                         c.Value = c.Value - gum
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("전산원반수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산원반수량", True, True))
                     c.Value = c.Value + ea
-                    c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                     c.Value = c.Value - ea
                 End If
 
@@ -658,32 +658,32 @@ Public Class MAKE_JEGOCOM
                 ' blocks run: 매출수량 first loses ea and then gains it back within the period.
                 If ASCAN(JIGARR, cust) > -1 Then
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("리스반품수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("리스반품수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                         c.Value = c.Value - ea
-                        c = f.fpS.Cells(agld, f.pos("리스반품부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("리스반품부가세", True, True))
                         c.Value = c.Value - gum
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("전산리스판수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산리스판수량", True, True))
                     c.Value = c.Value + ea
-                    c = f.fpS.Cells(agld, f.pos("리스반출수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("리스반출수량", True, True))
                     c.Value = c.Value - ea
                 End If
                 If ASCAN(JIGARR, daeche) > -1 Then
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("매출에누리수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출에누리수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매출에누리부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출에누리부가세", True, True))
                         c.Value = c.Value + gum
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("전산에누리수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산에누리수량", True, True))
                     c.Value = c.Value + ea
-                    c = f.fpS.Cells(agld, f.pos("에누리반출수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("에누리반출수량", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -693,43 +693,43 @@ Public Class MAKE_JEGOCOM
 
                     If ahbdayok Then
 
-                        c = f.fpS.Cells(agld, f.pos("업체매입수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("업체매입수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("매입수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입수량", True, True))
                         c.Value = c.Value + ea2
-                        c = f.fpS.Cells(agld, f.pos("수입수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("수입수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("수입부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("수입부가세", True, True))
                         c.Value = c.Value + gum
 
                         ' Kind 19 books VAT in 매입부가세 and profit net of vat, while kind 22 uses the
                         ' 봉건 columns and keeps the full margin. If ITEMMARG gives 1000 and vat is
                         ' 100, kind 19 adds 900 to 이익금액 and kind 22 adds 1000 to 봉이익금액.
                         If kind = 19 Then
-                            c = f.fpS.Cells(agld, f.pos("매입부가세", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("매입부가세", True, True))
                             c.Value = c.Value + PANVAT(gum, vat)
-                            c = f.fpS.Cells(agld, f.pos("매입세액", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("매입세액", True, True))
                             c.Value = c.Value + vat
                             If is이익계산 Then
-                                agle = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
-                                c = f.fpS.Cells(agld, f.pos("이익금액", True, True))
-                                c.Value = c.Value + (ITEMMARG(itemcode, price, agle, ea) - vat)
+                                d원가 = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
+                                c = f.fpS.Cells(n품목행, f.pos("이익금액", True, True))
+                                c.Value = c.Value + (ITEMMARG(itemcode, price, d원가, ea) - vat)
                             End If
                         Else
-                            c = f.fpS.Cells(agld, f.pos("매입봉건부가세", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("매입봉건부가세", True, True))
                             c.Value = c.Value + PANVAT(gum, vat)
-                            c = f.fpS.Cells(agld, f.pos("매입봉건세액", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("매입봉건세액", True, True))
                             c.Value = c.Value + vat
                             If is이익계산 Then
-                                agle = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
-                                c = f.fpS.Cells(agld, f.pos("봉이익금액", True, True))
-                                c.Value = c.Value + ITEMMARG(itemcode, price, agle, ea)
+                                d원가 = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
+                                c = f.fpS.Cells(n품목행, f.pos("봉이익금액", True, True))
+                                c.Value = c.Value + ITEMMARG(itemcode, price, d원가, ea)
                             End If
                         End If
                     End If
-                    c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입금액", True, True))
                     c.Value = c.Value + ea
-                    c = f.fpS.Cells(agld, f.pos("전산원판금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산원판금액", True, True))
                     c.Value = c.Value + ea
                 End If
 
@@ -741,44 +741,44 @@ Public Class MAKE_JEGOCOM
 
 
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("매입반품수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입반품수량", True, True))
                         c.Value = c.Value + ABS(ea)
-                        c = f.fpS.Cells(agld, f.pos("매입수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입수량", True, True))
                         c.Value = c.Value - ABS(ea)
-                        c = f.fpS.Cells(agld, f.pos("수입부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("수입부가세", True, True))
                         c.Value = c.Value - ABS(gum)
-                        c = f.fpS.Cells(agld, f.pos("부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("부가세", True, True))
                         c.Value = c.Value - ABS(PANVAT(gum, vat))
-                        c = f.fpS.Cells(agld, f.pos("매입세액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입세액", True, True))
                         c.Value = c.Value + vat
-                        c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매입금액", True, True))
                         c.Value = c.Value + ABS(PANVAT(gum, vat))
 
                         ' Kind 19 also lowers 매입부가세 by ABS(vat). Kind 22 changes no 봉건 VAT column
                         ' on returns.
                         If kind = 19 Then
-                            c = f.fpS.Cells(agld, f.pos("매입부가세", True, True))
+                            c = f.fpS.Cells(n품목행, f.pos("매입부가세", True, True))
                             c.Value = c.Value - ABS(vat)
                             ' As in MAKE1, the margin reversal needs svBANIB_SUN = 0 as well as
                             ' is이익계산.
                             If is이익계산 And svBANIB_SUN = 0 Then
-                                agle = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
-                                c = f.fpS.Cells(agld, f.pos("이익금액", True, True))
-                                c.Value = c.Value - (ITEMMARG(itemcode, price, agle, ea) - vat)
+                                d원가 = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
+                                c = f.fpS.Cells(n품목행, f.pos("이익금액", True, True))
+                                c.Value = c.Value - (ITEMMARG(itemcode, price, d원가, ea) - vat)
                             End If
                         Else
                             If is이익계산 And svBANIB_SUN = 0 Then
-                                agle = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
-                                c = f.fpS.Cells(agld, f.pos("봉이익금액", True, True))
-                                c.Value = c.Value - ITEMMARG(itemcode, price, agle, ea)
+                                d원가 = Q원가(oDatePrice, ddate, dno, kind, itemcode, ea, price, autokey, -1, "")
+                                c = f.fpS.Cells(n품목행, f.pos("봉이익금액", True, True))
+                                c.Value = c.Value - ITEMMARG(itemcode, price, d원가, ea)
                             End If
                         End If
                     End If
 
-                    c = f.fpS.Cells(agld, f.pos("매입금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입금액", True, True))
                     c.Value = c.Value + ABS(ea)
 
-                    c = f.fpS.Cells(agld, f.pos("전산원판금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("전산원판금액", True, True))
                     c.Value = c.Value - ABS(ea)
                 End If
 
@@ -786,27 +786,27 @@ Public Class MAKE_JEGOCOM
                 ' Kind 27 subtracts ea from the cancellation columns but adds it to 매출수량 and 매출금액.
                 If ASCAN(JIGARR, cust) > -1 Then
                     If ahbdayok Then
-                        c = f.fpS.Cells(agld, f.pos("판매취소수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("판매취소수량", True, True))
                         c.Value = c.Value - ea
-                        c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                         c.Value = c.Value + ea
-                        c = f.fpS.Cells(agld, f.pos("판매취소부가세", True, True))
+                        c = f.fpS.Cells(n품목행, f.pos("판매취소부가세", True, True))
                         c.Value = c.Value + gum
                     End If
-                    c = f.fpS.Cells(agld, f.pos("원장판매취소", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("원장판매취소", True, True))
                     c.Value = c.Value - ea
-                    c = f.fpS.Cells(agld, f.pos("매출금액", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출금액", True, True))
                     c.Value = c.Value + ea
                 End If
             ElseIf kind = 13 Then
                 ' Same in-period-only update of 매출수량 and 매입수량 as MAKE1, with no JIGARR check.
                 If ahbdayok Then
-                    c = f.fpS.Cells(agld, f.pos("매출수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매출수량", True, True))
                     c.Value = c.Value + ea
                 End If
             ElseIf kind = 21 Then
                 If ahbdayok Then
-                    c = f.fpS.Cells(agld, f.pos("매입수량", True, True))
+                    c = f.fpS.Cells(n품목행, f.pos("매입수량", True, True))
                     c.Value = c.Value + ea
                 End If
             End If
@@ -836,15 +836,15 @@ Public Class MAKE_JEGOCOM
 
         '//물건검색
         '//2004.9.10.: 매입수정시 최종입고 제대로 조회되게 함.'='
-        agld = aglg(itemcode)
+        n품목행 = F품목행찾기(itemcode)
         ' No lower MDAY1 bound is applied. A later date only replaces an earlier one, so lines can
         ' be fed in any order and the latest date up to MDAY2 survives. With equal dates, the
         ' first line processed keeps its price.
-        If agld > -1 AndAlso ddate <= MDAY2 AndAlso f.fpS.Cells(agld, f.pos("최종입고일", True, True)).Text < ddate Then
-            f.fpS.Cells(agld, f.pos("최종입고일", True, True)).Text = ddate
+        If n품목행 > -1 AndAlso ddate <= MDAY2 AndAlso f.fpS.Cells(n품목행, f.pos("최종입고일", True, True)).Text < ddate Then
+            f.fpS.Cells(n품목행, f.pos("최종입고일", True, True)).Text = ddate
             ' The price is written together with the date, so it always belongs to the voucher
             ' that set 최종입고일.
-            f.fpS.Cells(agld, f.pos("창고최종매입단가", True, True)).Text = _
+            f.fpS.Cells(n품목행, f.pos("창고최종매입단가", True, True)).Text = _
                   TRA(price, config.xxPICPR, "", -1, -1).Trim
         End If
     End Sub
@@ -854,17 +854,17 @@ Public Class MAKE_JEGOCOM
     ''' Returns the sheet row whose 오류조회코드 text equals n as text, or -1. With duplicates, the first
     ''' row wins.
     ''' </summary>
-    Private Function aglg(ByVal n As Integer) As Integer
+    Private Function F품목행찾기(ByVal n As Integer) As Integer
         ' The cache is built on the first call. If the sheet has no rows, it stays empty and is
         ' rescanned on every call.
-        If aglf.Count = 0 Then
+        If al오류조회코드.Count = 0 Then
             Dim i As Integer
             For i = 0 To f.fp.Sheets(0).RowCount - 1
-                aglf.Add(f.fp.Sheets(0).Cells(i, f.pos("오류조회코드", True, True)).Text)
+                al오류조회코드.Add(f.fp.Sheets(0).Cells(i, f.pos("오류조회코드", True, True)).Text)
             Next
         End If
         ' Matching is exact text, so a cell holding 0123 would not match n = 123.
-        aglg = aglf.IndexOf(n.ToString)
+        F품목행찾기 = al오류조회코드.IndexOf(n.ToString)
     End Function
 
 
@@ -959,20 +959,20 @@ Public Class MAKE_JEGOCOM
 
         End Select
 
-        agld = aglg(itemcode)
-        If agld > -1 Then
+        n품목행 = F품목행찾기(itemcode)
+        If n품목행 > -1 Then
             Dim c As FarPoint.Win.Spread.Cell
             ' True writes the current-stock columns and False writes the 전산원판 columns, so a run
             ' fills only one pair.
             If is현재고작성 Then
-                c = f.fpS.Cells(agld, f.pos("현재고", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("현재고", True, True))
                 c.Value = c.Value + q
-                c = f.fpS.Cells(agld, f.pos("현재고2", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("현재고2", True, True))
                 c.Value = c.Value + q2
             Else
-                c = f.fpS.Cells(agld, f.pos("전산원판", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("전산원판", True, True))
                 c.Value = c.Value + q
-                c = f.fpS.Cells(agld, f.pos("전산원판2", True, True))
+                c = f.fpS.Cells(n품목행, f.pos("전산원판2", True, True))
                 c.Value = c.Value + q2
             End If
         End If
