@@ -24,7 +24,7 @@ Partial Public Class MISULIST
         ahai = False
         프린트_준비()
         If ahai Then
-            miPrn = ahfj
+            miPrn = frm출력
             Thread다시시도끝 = 문자메시지출력
             Thread라벨 = 디엠라벨출력
             Thread다시시도 = True

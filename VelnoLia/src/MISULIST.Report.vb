@@ -48,49 +48,49 @@ Partial Public Class MISULIST
 
         Me.Cursor = Cursors.WaitCursor
         lb안내.Text = ""
-        ' ahak is the layout table used everywhere below. Row 0, column 0 holds the default item
+        ' a필드정의 is the layout table used everywhere below. Row 0, column 0 holds the default item
         ' string. Each further row describes one selectable item: column 1 its name, 2 its field
         ' expression, 4 its number format and 5 a setting copied into spFIELD. Dropdown index 4
         ' loads table 56; any other choice loads table 0.
         If cb양식.SelectedIndex = 4 Then
-            ahak = FreeFormUtil.F002_미수미지급현황(56) '양식번호
+            a필드정의 = FreeFormUtil.F002_미수미지급현황(56) '양식번호
         Else
-            ahak = FreeFormUtil.F002_미수미지급현황(0) '양식번호
+            a필드정의 = FreeFormUtil.F002_미수미지급현황(0) '양식번호
         End If
         ' Sized from the layout so that any layout index can be addressed. Row 0 stays unused,
         ' rows 1 to F항목갯수 each receive one chosen item, and column 3 is never written.
-        Dim s프로파일(ahak.GetUpperBound(0), 5) As Object
+        Dim s프로파일(a필드정의.GetUpperBound(0), 5) As Object
 
         ' A fresh print form is created on every run and registered in config.al독립폼 before any of
         ' the checks below.
-        ahfj = New frmPRINT
-        config.al독립폼.Add(New Object() {ahfj, ""})
+        frm출력 = New frmPRINT
+        config.al독립폼.Add(New Object() {frm출력, ""})
 
         ' ahaf is a one-shot switch. When set, it replaces the layout just chosen with table 61
-        ' together with the config section names ahap and ahaq, then clears itself so the next run
+        ' together with the config section names c열변경설정키 and c제목설정키, then clears itself so the next run
         ' goes back to the dropdown choice.
         If ahaf Then
-            ahak = FreeFormUtil.F002_미수미지급현황(61) '양식번호 - 단수
-            ahap = "미수금현황(단수) - 열%변경항목"
-            ahaq = "미수금현황(단수)"
+            a필드정의 = FreeFormUtil.F002_미수미지급현황(61) '양식번호 - 단수
+            c열변경설정키 = "미수금현황(단수) - 열%변경항목"
+            c제목설정키 = "미수금현황(단수)"
             ahaf = False
         End If
-        ' The user's item string is stored under section ahap, keyed by the layout's default
+        ' The user's item string is stored under section c열변경설정키, keyed by the layout's default
         ' string. It falls back to that default under one MAINWORK setting, or when its first two
         ' characters do not give a non-zero count, so an entry without a count is never decoded.
-        STR_P = util.cfgRead(ahap, ahak(0, 0), "")
+        STR_P = util.cfgRead(c열변경설정키, a필드정의(0, 0), "")
         If config.MAINWORK = "ixravo" Or Val(util.SUBS(STR_P, 1, 2)) = 0 Then
-            STR_P = ahak(0, 0)
+            STR_P = a필드정의(0, 0)
         End If
 
-        If util.cfgRead(ahaq, "", "") <> "" Then
-            ahfj.Text = util.TRIM(util.cfgRead(ahaq, "", ""))
+        If util.cfgRead(c제목설정키, "", "") <> "" Then
+            frm출력.Text = util.TRIM(util.cfgRead(c제목설정키, "", ""))
         ElseIf rd미수미지급.Checked Then
-            ahfj.Text = "미수미지급현황"
+            frm출력.Text = "미수미지급현황"
         ElseIf rd미수.Checked Then
-            ahfj.Text = "미수금현황"
+            frm출력.Text = "미수금현황"
         Else
-            ahfj.Text = "미지급금현황"
+            frm출력.Text = "미지급금현황"
         End If
 
         ' STR_P is positional: characters 1–2 hold the item count, and item ii is a three-digit
@@ -99,8 +99,8 @@ Partial Public Class MISULIST
         F항목갯수 = CInt(util.drVAL(util.SUBS(STR_P, 1, 2), True))
         ' CHK_FORM checks the count against the layout size before any index is read. NewFreeForm
         ' may rewrite STR_P, so the loop below decodes the returned string, not the stored one.
-        If Not FreeFormUtil.CHK_FORM(F항목갯수, ahak.GetUpperBound(0), STR_P, "") Then
-            ahfj.Dispose()
+        If Not FreeFormUtil.CHK_FORM(F항목갯수, a필드정의.GetUpperBound(0), STR_P, "") Then
+            frm출력.Dispose()
             Me.Cursor = Cursors.Arrow
             Thread시작버튼처리(False)
             Exit Sub
@@ -109,41 +109,41 @@ Partial Public Class MISULIST
         For ii = 1 To F항목갯수
             jj = CInt(util.drVAL(util.SUBS(STR_P, (ii - 1) * 3 + 4, 3), True))
             s프로파일(ii, 0) = jj - 1
-            s프로파일(ii, 1) = ahak(jj, 1)
-            s프로파일(ii, 2) = ahak(jj, 2)
-            s프로파일(ii, 4) = ahak(jj, 4)
-            s프로파일(ii, 5) = ahak(jj, 5)
+            s프로파일(ii, 1) = a필드정의(jj, 1)
+            s프로파일(ii, 2) = a필드정의(jj, 2)
+            s프로파일(ii, 4) = a필드정의(jj, 4)
+            s프로파일(ii, 5) = a필드정의(jj, 5)
         Next ii
 
         ' spFIELD is zero-based with one row per chosen item: column 0 the item name, 1 its number
         ' format, 2 the layout's column-5 setting and 4 the zero-based layout index. Column 3 is
         ' left empty, and the first item never gets a format here.
-        ahfj.spFIELD = New String(F항목갯수 - 1, 4) {}
+        frm출력.spFIELD = New String(F항목갯수 - 1, 4) {}
         For ii = 1 To F항목갯수
-            ahfj.spFIELD(ii - 1, 0) = s프로파일(ii, 1)
+            frm출력.spFIELD(ii - 1, 0) = s프로파일(ii, 1)
             If ii = 1 Then
-                ahfj.spFIELD(ii - 1, 1) = ""
+                frm출력.spFIELD(ii - 1, 1) = ""
             Else
-                ahfj.spFIELD(ii - 1, 1) = s프로파일(ii, 4)
+                frm출력.spFIELD(ii - 1, 1) = s프로파일(ii, 4)
             End If
-            ahfj.spFIELD(ii - 1, 2) = s프로파일(ii, 5)
-            ahfj.spFIELD(ii - 1, 4) = s프로파일(ii, 0)
+            frm출력.spFIELD(ii - 1, 2) = s프로파일(ii, 5)
+            frm출력.spFIELD(ii - 1, 4) = s프로파일(ii, 0)
         Next ii
 
-        ' Saved per-user column changes are applied from section ahap. The title, automatic column
+        ' Saved per-user column changes are applied from section c열변경설정키. The title, automatic column
         ' width and a 1000-row limit are then set before fp정의 builds the sheet. Below, pos and
         ' pos체크 look columns up by item name on this sheet, and a result of -1 from pos체크 is
         ' treated as an item the user did not choose.
-        ahfj.F항목변경값불러오기(ahap, 0)
-        ahfj.spEXTEND = New String(,) {{"제목", ""}, {"항목폭자동조절", "YES"}, {"제한줄수", "1000"}}
-        ahfj.Title = ahfj.Text
-        ahfj.c환경폭디폴트 = ahas
-        ahfj.c환경폰트디폴트 = ahat
-        ahfj.fp정의(True, True)
+        frm출력.F항목변경값불러오기(c열변경설정키, 0)
+        frm출력.spEXTEND = New String(,) {{"제목", ""}, {"항목폭자동조절", "YES"}, {"제한줄수", "1000"}}
+        frm출력.Title = frm출력.Text
+        frm출력.c환경폭디폴트 = ahas
+        frm출력.c환경폰트디폴트 = ahat
+        frm출력.fp정의(True, True)
 
         ' Only a warning, shown when one item is on the layout but the sales total item ending in
         ' 합계 is not; the run continues either way.
-        If util.HSCAN(ahfj.spFIELD, "") > -1 AndAlso util.HSCAN(ahfj.spFIELD, FreeFormUtil.FPANVAT매출판매() & "합계") = -1 Then
+        If util.HSCAN(frm출력.spFIELD, "") > -1 AndAlso util.HSCAN(frm출력.spFIELD, FreeFormUtil.FPANVAT매출판매() & "합계") = -1 Then
             MsgBox(FreeFormUtil.FPANVAT매출판매() & "금액을 배열주기 합계과 배열주기 금액으로 변경해야합니다", MsgBoxStyle.OkOnly)
         End If
 
@@ -199,7 +199,7 @@ Partial Public Class MISULIST
         Else
             List_거래처코드 = util.F거래처자유범위(kind시작.Value, kind끝.Value)
         End If
-        ahfj.SubTitle = New String() {S기간, "", MainUt.P정렬범위(S범위, tb거래처시작범위.Text, tb거래처끝범위.Text, True, False)}
+        frm출력.SubTitle = New String() {S기간, "", MainUt.P정렬범위(S범위, tb거래처시작범위.Text, tb거래처끝범위.Text, True, False)}
 
         시작월 = util.MONTH(util.CTOD(util.YEAR4(ahal)))
         끝월 = util.MONTH(util.CTOD(util.YEAR4(aham)))
@@ -250,19 +250,19 @@ Partial Public Class MISULIST
             S조건 = "거래구분 <> 0"
         End If
 
-        ' ahaz is the shared scratch buffer for SQL text and is reused many times below. Here it
+        ' sql조회 is the shared scratch buffer for SQL text and is reused many times below. Here it
         ' holds the joined partner codes, with the final character trimmed, before being ANDed to
         ' the condition.
         If List_거래처코드.Count > 0 Then
-            ahaz = ""
+            sql조회 = ""
             For ii = 0 To List_거래처코드.Count - 1
-                ahaz &= List_거래처코드(ii) & ""
+                sql조회 &= List_거래처코드(ii) & ""
             Next ii
-            ahaz = "" & util.SUBS(ahaz, 1, ahaz.Length - 1) & ""
+            sql조회 = "" & util.SUBS(sql조회, 1, sql조회.Length - 1) & ""
             If S조건 = "" Then
-                S조건 = ahaz
+                S조건 = sql조회
             Else
-                S조건 = S조건 & " And " & ahaz
+                S조건 = S조건 & " And " & sql조회
             End If
         End If
 
@@ -334,14 +334,14 @@ Partial Public Class MISULIST
         ' then added and the tables for cYY(ahan) and cYY(ahan - 1) are both named; otherwise only
         ' the current year's table is used. And binds tighter than Or, so each half of the test
         ' also requires the item to be present.
-        If util.HSCAN(ahfj.spFIELD, "") > -1 And Not (util.drLEFT(전월_out, 2) = util.drLEFT(ahal, 2)) Or util.HSCAN(ahfj.spFIELD, "") > -1 And Not (util.drLEFT(전전_out, 2) = util.drLEFT(aham, 2)) Then
+        If util.HSCAN(frm출력.spFIELD, "") > -1 And Not (util.drLEFT(전월_out, 2) = util.drLEFT(ahal, 2)) Or util.HSCAN(frm출력.spFIELD, "") > -1 And Not (util.drLEFT(전전_out, 2) = util.drLEFT(aham, 2)) Then
             S컬럼 &= ""
             For ii = 1 To 12
                 S컬럼 = S컬럼 & "" & util.STRZERO(ii, 2) & "" & util.STRZERO(ii, 2)
             Next ii
-            ahaz = "" & S필드목록 & S컬럼 & "" & util.cYY(ahan) & "" & util.cYY(ahan - 1) & "" & S조건 & "" & S정렬
+            sql조회 = "" & S필드목록 & S컬럼 & "" & util.cYY(ahan) & "" & util.cYY(ahan - 1) & "" & S조건 & "" & S정렬
         Else
-            ahaz = "" & S필드목록 & S컬럼 & "" & util.cYY(ahan) & "" & S조건 & "" & S정렬
+            sql조회 = "" & S필드목록 & S컬럼 & "" & util.cYY(ahan) & "" & S조건 & "" & S정렬
         End If
 
         ' One connection serves every query in this method, as well as CDatePrice and
@@ -351,7 +351,7 @@ Partial Public Class MISULIST
         dt월별 = New DataTable
         dt미결 = New DataTable
         cn.Open()
-        da = New OleDb.OleDbDataAdapter(ahaz, cn)
+        da = New OleDb.OleDbDataAdapter(sql조회, cn)
         dt거래처 = New DataTable
         ' A failed partner query shows the database message and stops before any row is written.
         Try
@@ -371,17 +371,17 @@ Partial Public Class MISULIST
         dt참조A = New DataTable
         dt참조B = New DataTable
         dt참조C = New DataTable
-        If ahfj.pos체크("", True) > -1 Then
+        If frm출력.pos체크("", True) > -1 Then
             da = New OleDb.OleDbDataAdapter("", cn)
             da.Fill(dt참조A)
             dt참조A.DefaultView.Sort = ""
         End If
-        If ahfj.pos체크("", True) > -1 Then
+        If frm출력.pos체크("", True) > -1 Then
             da = New OleDb.OleDbDataAdapter("", cn)
             da.Fill(dt참조B)
             dt참조B.DefaultView.Sort = ""
         End If
-        If ahfj.pos체크("", True) > -1 Then
+        If frm출력.pos체크("", True) > -1 Then
             da = New OleDb.OleDbDataAdapter("", cn)
             da.Fill(dt참조C)
             dt참조C.DefaultView.Sort = ""
@@ -390,34 +390,34 @@ Partial Public Class MISULIST
         ' The aging columns are labelled by month: the current month of dt2, then one, two and
         ' three months back, and four months back marked as the analysis base. Each label is the
         ' first five characters of DTOC for the shifted date; the same strings are later compared
-        ' with transaction dates. ahev and ahex both hold the month one back.
-        If ahfj.pos체크("당월미수금", True) > -1 Then
-            ahfj.fpS.Columns(ahfj.pos("당월미수금", True)).Visible = Not ck월별미수당월제외.Checked
+        ' with transaction dates. ahev and c전월 both hold the month one back.
+        If frm출력.pos체크("당월미수금", True) > -1 Then
+            frm출력.fpS.Columns(frm출력.pos("당월미수금", True)).Visible = Not ck월별미수당월제외.Checked
             ahev = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-1), False, 0), 5)
-            ahew = util.drLEFT(util.DTOC(dt2.Value.AddMonths(0), False, 0), 5)
-            ahex = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-1), False, 0), 5)
-            ahey = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-2), False, 0), 5)
-            ahez = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-3), False, 0), 5)
-            ahfa = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-4), False, 0), 5)
-            열번호 = ahfj.pos체크("당월미수금", True)
-            If 열번호 > -1 Then ahfj.fpS.ColumnHeader.Cells(0, 열번호).Text = ahew
-            열번호 = ahfj.pos체크("전월미수금", True)
-            If 열번호 > -1 Then ahfj.fpS.ColumnHeader.Cells(0, 열번호).Text = ahex
-            열번호 = ahfj.pos체크("전전월미수금", True)
-            If 열번호 > -1 Then ahfj.fpS.ColumnHeader.Cells(0, 열번호).Text = ahey
-            열번호 = ahfj.pos체크("전전전월미수금", True)
-            If 열번호 > -1 Then ahfj.fpS.ColumnHeader.Cells(0, 열번호).Text = ahez
-            열번호 = ahfj.pos체크("당월기준미수금", True)
-            If 열번호 > -1 Then ahfj.fpS.ColumnHeader.Cells(0, 열번호).Text = ahfa & "분석대상"
-            열번호 = ahfj.pos체크("제목코드", True)
-            If 열번호 > -1 Then ahfj.fpS.ColumnHeader.Cells(0, 열번호).Text = "제목코드"
+            c당월 = util.drLEFT(util.DTOC(dt2.Value.AddMonths(0), False, 0), 5)
+            c전월 = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-1), False, 0), 5)
+            c전전월 = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-2), False, 0), 5)
+            c3개월전월 = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-3), False, 0), 5)
+            c4개월전월 = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-4), False, 0), 5)
+            열번호 = frm출력.pos체크("당월미수금", True)
+            If 열번호 > -1 Then frm출력.fpS.ColumnHeader.Cells(0, 열번호).Text = c당월
+            열번호 = frm출력.pos체크("전월미수금", True)
+            If 열번호 > -1 Then frm출력.fpS.ColumnHeader.Cells(0, 열번호).Text = c전월
+            열번호 = frm출력.pos체크("전전월미수금", True)
+            If 열번호 > -1 Then frm출력.fpS.ColumnHeader.Cells(0, 열번호).Text = c전전월
+            열번호 = frm출력.pos체크("전전전월미수금", True)
+            If 열번호 > -1 Then frm출력.fpS.ColumnHeader.Cells(0, 열번호).Text = c3개월전월
+            열번호 = frm출력.pos체크("당월기준미수금", True)
+            If 열번호 > -1 Then frm출력.fpS.ColumnHeader.Cells(0, 열번호).Text = c4개월전월 & "분석대상"
+            열번호 = frm출력.pos체크("제목코드", True)
+            If 열번호 > -1 Then frm출력.fpS.ColumnHeader.Cells(0, 열번호).Text = "제목코드"
 
             ' The monthly sales rows start four months before dt2 and cover dt2's year and the
             ' previous one, so a dt2 in February still reaches back into last October.
             S시작월 = util.drLEFT(util.DTOC(dt2.Value.AddMonths(-4), False, 0), 5) & "-01-01"
-            ahaz = "" & S시작월 & ""
-            ahaz = util.UNION_ALL_전표(dt2.Value.Year - 1, dt2.Value.Year, ahaz, 1)
-            da = New OleDb.OleDbDataAdapter(ahaz, cn)
+            sql조회 = "" & S시작월 & ""
+            sql조회 = util.UNION_ALL_전표(dt2.Value.Year - 1, dt2.Value.Year, sql조회, 1)
+            da = New OleDb.OleDbDataAdapter(sql조회, cn)
             lb안내.Text = "월별 미수금 조회중"
             da.Fill(dt월별)
         End If
@@ -442,7 +442,7 @@ Partial Public Class MISULIST
         ' by a configured number of years, but never below svSTARTYEAR, and the queries run up to
         ' aham without a lower bound. Otherwise they start at ahal's month.
         If config.XDB = "SQL" Then
-            If util.HSCAN(ahfj.spFIELD, "") > -1 Then
+            If util.HSCAN(frm출력.spFIELD, "") > -1 Then
                 ahan = ahan - util.cfg숫자("", "", "")
                 If ahan < config.svSTARTYEAR Then ahan = config.svSTARTYEAR
                 ahba = "" & aham & "" & S추가조건
@@ -453,15 +453,15 @@ Partial Public Class MISULIST
             End If
         Else
             dt최근거래 = New DataTable
-            If util.HSCAN(ahfj.spFIELD, "") > -1 Then
+            If util.HSCAN(frm출력.spFIELD, "") > -1 Then
                 ahan = ahan - util.cfg숫자("", "", "")
                 If ahan < config.svSTARTYEAR Then ahan = config.svSTARTYEAR
                 S전표 = ""
                 S전표 = util.UNION_ALL_전표(ahan, ahao, "DRP_DealMonth거래", 1)
-                ahaz = "" & S전표.ToString & "" & aham & "" & S전표.ToString & "" & aham & "" & S전표.ToString & "" & aham & "" & S전표.ToString & "" & aham & ""
+                sql조회 = "" & S전표.ToString & "" & aham & "" & S전표.ToString & "" & aham & "" & S전표.ToString & "" & aham & "" & S전표.ToString & "" & aham & ""
                 Try
                     dt최근거래 = New DataTable
-                    da = New OleDb.OleDbDataAdapter(ahaz, cn)
+                    da = New OleDb.OleDbDataAdapter(sql조회, cn)
                     da.Fill(dt최근거래)
                     dt최근거래.DefaultView.Sort = ""
                 Catch ex As Exception
@@ -484,10 +484,10 @@ Partial Public Class MISULIST
         ' statement, so a period that spans a year end is read in one fill.
         ahba = util.UNION_ALL_전표(ahan, ahao, ahba, 1)
         ahbb = util.UNION_ALL_전표(ahan, ahao, ahbb, 1)
-        ahaz = ahba & "" & ahbb
+        sql조회 = ahba & "" & ahbb
         Try
             dt거래내역 = New DataTable
-            da = New OleDb.OleDbDataAdapter(ahaz, cn)
+            da = New OleDb.OleDbDataAdapter(sql조회, cn)
             da.Fill(dt거래내역)
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
@@ -506,14 +506,14 @@ Partial Public Class MISULIST
         ' The rows of month 당월마감월 in 전월_out's year are read here, and the month before that just
         ' below. Both are read only when their items are on the layout, so dv전월 and dv전전월 exist
         ' only in that case.
-        If util.HSCAN(ahfj.spFIELD, "") > -1 Then
+        If util.HSCAN(frm출력.spFIELD, "") > -1 Then
             lb안내.Text = ""
             ahba = "" & util.drLEFT(전월_out, 2) & "" & util.drLEFT(전월_out, 2) & "" & util.STRZERO(당월마감월, 2) & "" & S추가조건
             ahbb = "" & util.drLEFT(전월_out, 2) & "" & util.drLEFT(전월_out, 2) & "" & util.STRZERO(당월마감월, 2) & ""
-            ahaz = ahba & "" & ahbb
+            sql조회 = ahba & "" & ahbb
             Try
                 dt전월거래 = New DataTable
-                da = New OleDb.OleDbDataAdapter(ahaz, cn)
+                da = New OleDb.OleDbDataAdapter(sql조회, cn)
                 da.Fill(dt전월거래)
                 dv전월 = New DataView(dt전월거래)
                 dv전월.RowStateFilter = DataViewRowState.CurrentRows
@@ -526,14 +526,14 @@ Partial Public Class MISULIST
                 Exit Sub
             End Try
         End If
-        If util.HSCAN(ahfj.spFIELD, "") > -1 Then
+        If util.HSCAN(frm출력.spFIELD, "") > -1 Then
             lb안내.Text = ""
             ahba = "" & util.drLEFT(전전_out, 2) & "" & util.drLEFT(전전_out, 2) & "" & util.STRZERO(전월마감월, 2) & "" & S추가조건
             ahbb = "" & util.drLEFT(전전_out, 2) & "" & util.drLEFT(전전_out, 2) & "" & util.STRZERO(전월마감월, 2) & ""
-            ahaz = ahba & "" & ahbb
+            sql조회 = ahba & "" & ahbb
             Try
                 dt전전월거래 = New DataTable
-                da = New OleDb.OleDbDataAdapter(ahaz, cn)
+                da = New OleDb.OleDbDataAdapter(sql조회, cn)
                 da.Fill(dt전전월거래)
                 dv전전월 = New DataView(dt전전월거래)
                 dv전전월.RowStateFilter = DataViewRowState.CurrentRows
@@ -550,14 +550,14 @@ Partial Public Class MISULIST
         lb안내.Text = ""
         ' CDatePrice is built only when a sales margin or staff column is shown. The margin block
         ' in the row loop checks the same two items before using it.
-        If util.HSCAN(ahfj.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(ahfj.spFIELD, config.SaName("") & "") > -1 Then
+        If util.HSCAN(frm출력.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(frm출력.spFIELD, config.SaName("") & "") > -1 Then
             원가계산 = New CDatePrice(cn, ahal, aham)
         End If
         ahah = ahah + dt거래처.Rows.Count
         lb안내.Text = ""
         ' The sheet gets one row per partner up front. Later kept rows overwrite rows that fail
         ' the balance filter, and the count is cut at the end.
-        ahfj.fpS.RowCount = dt거래처.Rows.Count
+        frm출력.fpS.RowCount = dt거래처.Rows.Count
 
         For 행번호 = 0 To dt거래처.Rows.Count - 1
             ahah = ahah + 7
@@ -572,11 +572,11 @@ Partial Public Class MISULIST
                 ' above 0, so with tb소계 = 3 a key of ABCDE is shown as ABC.
                 Select Case STR_Z
                     Case ""
-                        ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = MainUt.GURSTR(CInt(.Item(STR_Z)))
+                        frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = MainUt.GURSTR(CInt(.Item(STR_Z)))
                     Case "", "", "", "", "", "", "", ""
-                        ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.StrIF(CDbl(tb소계.Text) <= 0, util.NullToStr(.Item(STR_Z)), util.drLEFT(util.NullToStr(.Item(STR_Z)), CInt(tb소계.Text)))
+                        frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.StrIF(CDbl(tb소계.Text) <= 0, util.NullToStr(.Item(STR_Z)), util.drLEFT(util.NullToStr(.Item(STR_Z)), CInt(tb소계.Text)))
                     Case Else
-                        ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.StrIF(CDbl(tb소계.Text) <= 0, CStr(.Item(STR_Z)), util.drLEFT(CStr(.Item(STR_Z)), CInt(tb소계.Text)))
+                        frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.StrIF(CDbl(tb소계.Text) <= 0, CStr(.Item(STR_Z)), util.drLEFT(CStr(.Item(STR_Z)), CInt(tb소계.Text)))
                 End Select
                 전월잔액 = util.NullToNum(.Item(""))
                 ' Opening balance: the base balance column plus one monthly column per month
@@ -589,7 +589,7 @@ Partial Public Class MISULIST
 
             ' Under this backend setting, the latest-date fields start from dt최근거래 when it has a
             ' row for the partner; the transaction loop then only raises them.
-            If config.XDB = "" AndAlso util.HSCAN(ahfj.spFIELD, "") > -1 AndAlso dt최근거래.Rows.Count > 0 Then
+            If config.XDB = "" AndAlso util.HSCAN(frm출력.spFIELD, "") > -1 AndAlso dt최근거래.Rows.Count > 0 Then
                 찾은행 = dt최근거래.DefaultView.Find(거래처코드)
                 If 찾은행 > -1 Then
                     ahcu = CStr(dt최근거래.DefaultView(찾은행)(""))
@@ -908,7 +908,7 @@ Partial Public Class MISULIST
                                 End Select
                                 ' ahch and ahci split the sales kinds by whether PART_FOUND
                                 ' accepts the item code.
-                                If util.HSCAN(ahfj.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(ahfj.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Then
+                                If util.HSCAN(frm출력.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(frm출력.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Then
                                     Select Case agzo
                                         Case 1, 3, 19
                                             If MainUt.PART_FOUND(agzl, -1) Then
@@ -1048,7 +1048,7 @@ Partial Public Class MISULIST
                                     ahcm = ahcm + (agzv + agzw)
                                 End If
                             End If
-                            If util.HSCAN(ahfj.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(ahfj.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Then
+                            If util.HSCAN(frm출력.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(frm출력.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Then
                                 Select Case agzo
                                     Case 22
                                         If MainUt.PART_FOUND(agzl, -1) Then
@@ -1065,7 +1065,7 @@ Partial Public Class MISULIST
                     ' 19 or 22 adds its margin once. Q원가 gives the cost ahdf. ITEMMARG is added
                     ' when agzs is positive, subtracted when agzs is zero or negative and
                     ' svBANIB_SUN is 0, and ignored otherwise.
-                    If (util.HSCAN(ahfj.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(ahfj.spFIELD, config.SaName("") & "") > -1) And util.ASCAN(New Integer() {1, 3, 19, 22}, agzo) > -1 Then
+                    If (util.HSCAN(frm출력.spFIELD, FreeFormUtil.FPANVAT매출판매() & "") > -1 Or util.HSCAN(frm출력.spFIELD, config.SaName("") & "") > -1) And util.ASCAN(New Integer() {1, 3, 19, 22}, agzo) > -1 Then
                         ahdf = MainUt.Q원가(원가계산, agze, agzm, agzo, agzl, agzs, agzu, agzz, -1, "")
                         If agzs > 0 Then
                             ahcc = ahcc + MainUt.ITEMMARG(agzl, agzu, ahdf, agzs)
@@ -1093,7 +1093,7 @@ Partial Public Class MISULIST
             ' the balance before the previous month and ahdj that month's column. With ahal in
             ' May, 당월마감월 is 4, so ahdi sums the base column and months 01 to 03, and ahdj reads
             ' month 04.
-            If util.HSCAN(ahfj.spFIELD, "") > -1 Then
+            If util.HSCAN(frm출력.spFIELD, "") > -1 Then
                 If util.drLEFT(전월_out, 2) = util.drLEFT(ahal, 2) Then
                     S접두 = ""
                 Else
@@ -1126,7 +1126,7 @@ Partial Public Class MISULIST
 
             ' Same as the block above, one month further back: ahdn, ahdo and ahdp through ahdr
             ' come from 전월마감월, 전전_out and dv전전월.
-            If util.HSCAN(ahfj.spFIELD, "") > -1 Then
+            If util.HSCAN(frm출력.spFIELD, "") > -1 Then
                 If util.drLEFT(전전_out, 2) = util.drLEFT(ahal, 2) Then
                     S접두 = ""
                 Else
@@ -1161,17 +1161,17 @@ Partial Public Class MISULIST
             ' Runs one extra query per partner, from the date returned by GuraeRead up to year
             ' ahao. ahdu is the sum of two fields of the first result row; a blank date leaves
             ' ahdu at 0.
-            If util.HSCAN(ahfj.spFIELD, "") > -1 AndAlso config.XDB = "" Then
+            If util.HSCAN(frm출력.spFIELD, "") > -1 AndAlso config.XDB = "" Then
                 ahdu = 0
                 agze = CStr(DBUtil.GuraeRead("", 거래처코드, False, False))
                 If agze.Trim.Length > 0 Then
                     시작년 = util.CTOD(agze).Year
                     끝년 = ahao
-                    ahaz = "" & util.DTOC(util.CTOD(agze), False, 0) & ""
-                    ahaz = util.UNION_ALL_전표(시작년, 끝년, ahaz, 1)
-                    ahba = "" & ahaz & ""
+                    sql조회 = "" & util.DTOC(util.CTOD(agze), False, 0) & ""
+                    sql조회 = util.UNION_ALL_전표(시작년, 끝년, sql조회, 1)
+                    ahba = "" & sql조회 & ""
                     ahba = ahba & "" & 거래처코드 & ""
-                    ahbb = "" & ahaz & ""
+                    ahbb = "" & sql조회 & ""
                     ahbb = ahbb & "" & 거래처코드 & ""
                     ahbd = "" & ahba & "" & ahbb & ""
                     da = New OleDb.OleDbDataAdapter(ahbd, cn)
@@ -1186,7 +1186,7 @@ Partial Public Class MISULIST
             ' Turnover divides ahds by the average of the balances at ahal and aham. With balances
             ' 400 and 600 the average is 500, so an ahds of 2000 gives 4. A zero average gives 0
             ' instead of a division error.
-            If util.HSCAN(ahfj.spFIELD, "") > -1 Then
+            If util.HSCAN(frm출력.spFIELD, "") > -1 Then
                 ahdw = 0
                 ahdw = ahdw + MainUt.CUSTJAN_DATE(cn, ahal, -1, 거래처코드, 0, 0, True)
                 ahdw = ahdw + MainUt.CUSTJAN_DATE(cn, aham, -1, 거래처코드, 0, 0, False)
@@ -1201,7 +1201,7 @@ Partial Public Class MISULIST
             ' shown, sums the values posted on exactly the latest dates found in the first pass.
             ' aher and ahes take agzv + agzw, ahet takes agzv plus agzw for kind 11, and aheu
             ' takes agzv.
-            If ahfj.pos체크("", True) > -1 OrElse ahfj.pos체크("", True) > -1 OrElse ahfj.pos체크("", True) > -1 OrElse ahfj.pos체크("", True) > -1 Then
+            If frm출력.pos체크("", True) > -1 OrElse frm출력.pos체크("", True) > -1 OrElse frm출력.pos체크("", True) > -1 OrElse frm출력.pos체크("", True) > -1 Then
                 시작행 = dv거래.Find(거래처코드)
                 For 거래행 = 시작행 To dv거래.Count - 1
                     If 시작행 = -1 Then Exit For
@@ -1256,7 +1256,7 @@ Partial Public Class MISULIST
             ' The aging split runs when MainUt.VIPnew유료 passes and all six aging items are on the
             ' layout. ahff is the partner's cutoff day; when it is non-zero, its two digits are
             ' appended to each month string, so the buckets turn over on that day.
-            If MainUt.VIPnew유료(False) AndAlso ahfj.pos체크("", True) > -1 AndAlso ahfj.pos체크("", True) > -1 AndAlso ahfj.pos체크("", True) > -1 AndAlso ahfj.pos체크("", True) > -1 AndAlso ahfj.pos체크("", True) > -1 AndAlso ahfj.pos체크("", True) > -1 Then
+            If MainUt.VIPnew유료(False) AndAlso frm출력.pos체크("", True) > -1 AndAlso frm출력.pos체크("", True) > -1 AndAlso frm출력.pos체크("", True) > -1 AndAlso frm출력.pos체크("", True) > -1 AndAlso frm출력.pos체크("", True) > -1 AndAlso frm출력.pos체크("", True) > -1 Then
                 ahff = CInt(util.NullToNum(dt거래처.Rows(행번호)("")))
                 If ahff = 0 Then
                     ahfb = ""
@@ -1286,13 +1286,13 @@ Partial Public Class MISULIST
                         ' month bound and closed at its upper one, and the newest bucket ends at
                         ' dt2's day within the current month. Rows dated four or more months back
                         ' fall into no bucket.
-                        If agze > ahex & ahfb And agze <= ahew & "" & util.STRZERO(dt2.Value.Day, 2) Then
+                        If agze > c전월 & ahfb And agze <= c당월 & "" & util.STRZERO(dt2.Value.Day, 2) Then
                             ahej = ahej + agzx
-                        ElseIf agze > ahey & ahfb And agze <= ahex & ahfb Then
+                        ElseIf agze > c전전월 & ahfb And agze <= c전월 & ahfb Then
                             ahek = ahek + agzx
-                        ElseIf agze > ahez & ahfb And agze <= ahey & ahfb Then
+                        ElseIf agze > c3개월전월 & ahfb And agze <= c전전월 & ahfb Then
                             ahel = ahel + agzx
-                        ElseIf agze > ahfa & ahfb And agze <= ahez & ahfb Then
+                        ElseIf agze > c4개월전월 & ahfb And agze <= c3개월전월 & ahfb Then
                             ahem = ahem + agzx
                         End If
                     End If
@@ -1306,49 +1306,49 @@ Partial Public Class MISULIST
                 If ahep >= ahej Then
                     ahep = ahep - ahej
                     aheq = aheq + ahej
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahej, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahej, config.xxPICGUM, "", -1, -1)
                 Else
                     aheq = aheq + ahep
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
                     ahep = 0
                 End If
                 If ahep >= ahek Then
                     ahep = ahep - ahek
                     aheq = aheq + ahek
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahek, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahek, config.xxPICGUM, "", -1, -1)
                 Else
                     aheq = aheq + ahep
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
                     ahep = 0
                 End If
                 If ahep >= ahel Then
                     ahep = ahep - ahel
                     aheq = aheq + ahel
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahel, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahel, config.xxPICGUM, "", -1, -1)
                 Else
                     aheq = aheq + ahep
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
                     ahep = 0
                 End If
                 If ahep >= ahem Then
                     ahep = ahep - ahem
                     aheq = aheq + ahem
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahem, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahem, config.xxPICGUM, "", -1, -1)
                 Else
                     aheq = aheq + ahep
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
                     ahep = 0
                 End If
                 ' Whatever is left after the four buckets is shown as the older remainder and also
                 ' counted in aheq.
                 aheq = aheq + ahep
-                ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
+                frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(ahep, config.xxPICGUM, "", -1, -1)
                 ' With the current month excluded, the total leaves out the newest bucket: 1500 -
                 ' 800 = 700 in the example above, matching the hidden current-month column.
                 If ck월별미수당월제외.Checked Then
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(aheq - ahej, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(aheq - ahej, config.xxPICGUM, "", -1, -1)
                 Else
-                    ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text = util.TRA(aheq, config.xxPICGUM, "", -1, -1)
+                    frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text = util.TRA(aheq, config.xxPICGUM, "", -1, -1)
                 End If
             End If
 
@@ -1580,11 +1580,11 @@ Partial Public Class MISULIST
                 ' Unformatted items are written as plain text. When drTYPE matches, f숫자소트변환
                 ' produces the text; otherwise TRA applies the item's format.
                 If s프로파일(jj, 4) = "" Then
-                    ahfj.fpS.Cells(행번호, jj - 1).Text = CStr(값)
+                    frm출력.fpS.Cells(행번호, jj - 1).Text = CStr(값)
                 ElseIf util.drTYPE(값) = "" Then
-                    ahfj.fpS.Cells(행번호, jj - 1).Text = CStr(ahfj.f숫자소트변환(CDec(값), CStr(s프로파일(jj, 4))))
+                    frm출력.fpS.Cells(행번호, jj - 1).Text = CStr(frm출력.f숫자소트변환(CDec(값), CStr(s프로파일(jj, 4))))
                 Else
-                    ahfj.fpS.Cells(행번호, jj - 1).Text = util.TRA(CDec(값), CStr(s프로파일(jj, 4)), "", -1, -1)
+                    frm출력.fpS.Cells(행번호, jj - 1).Text = util.TRA(CDec(값), CStr(s프로파일(jj, 4)), "", -1, -1)
                 End If
             Next jj
 
@@ -1611,19 +1611,19 @@ Partial Public Class MISULIST
             If ahbe Then
                 출력행 = 출력행 + 1
                 If 출력행 <> 행번호 Then
-                    For jj = 0 To ahfj.fpS.ColumnCount - 1
-                        ahfj.fpS.Cells(출력행, jj).Value = ahfj.fpS.Cells(행번호, jj).Value
+                    For jj = 0 To frm출력.fpS.ColumnCount - 1
+                        frm출력.fpS.Cells(출력행, jj).Value = frm출력.fpS.Cells(행번호, jj).Value
                     Next jj
                 End If
             End If
         Next 행번호
 
         ' Cuts the sheet down to the kept rows; the connection is not needed after this.
-        ahfj.fpS.RowCount = 출력행 + 1
+        frm출력.fpS.RowCount = 출력행 + 1
         cn.Close()
         ' When no row is kept, the print form is disposed and ahai stays unset.
-        If ahfj.fpS.RowCount = 0 Then
-            ahfj.Dispose()
+        If frm출력.fpS.RowCount = 0 Then
+            frm출력.Dispose()
             Me.Cursor = Cursors.Arrow
             Thread시작버튼처리(False)
             MsgBox("", MsgBoxStyle.OkOnly)
@@ -1633,37 +1633,37 @@ Partial Public Class MISULIST
         ' columns. Each row's first six cell texts, plus two blanks, become one entry of
         ' config.xSMS메시지, and xSMS연동금지 stays raised while the list is filled.
         If 문자메시지출력 Then
-            If util.HSCAN(ahfj.spFIELD, "") = -1 OrElse ahfj.pos("", True) <> 0 Then
-                ahfj.Dispose()
+            If util.HSCAN(frm출력.spFIELD, "") = -1 OrElse frm출력.pos("", True) <> 0 Then
+                frm출력.Dispose()
                 Me.Cursor = Cursors.Arrow
                 Thread시작버튼처리(False)
                 MsgBox("", MsgBoxStyle.Information, "")
-                ahfj.Dispose()
+                frm출력.Dispose()
                 Exit Sub
             End If
-            If ahfj.fpS.ColumnCount < 6 Then
-                ahfj.Dispose()
+            If frm출력.fpS.ColumnCount < 6 Then
+                frm출력.Dispose()
                 Me.Cursor = Cursors.Arrow
                 Thread시작버튼처리(False)
                 MsgBox("", MsgBoxStyle.Critical, "")
-                ahfj.Dispose()
+                frm출력.Dispose()
                 Exit Sub
             End If
             config.xSMS연동금지 = True
-            For 행번호 = 0 To ahfj.fpS.RowCount - 1
-                config.xSMS메시지.Add(New String() {ahfj.fpS.Cells(행번호, 0).Text, ahfj.fpS.Cells(행번호, 1).Text, ahfj.fpS.Cells(행번호, 2).Text, ahfj.fpS.Cells(행번호, 3).Text, ahfj.fpS.Cells(행번호, 4).Text, ahfj.fpS.Cells(행번호, 5).Text, "", ""})
+            For 행번호 = 0 To frm출력.fpS.RowCount - 1
+                config.xSMS메시지.Add(New String() {frm출력.fpS.Cells(행번호, 0).Text, frm출력.fpS.Cells(행번호, 1).Text, frm출력.fpS.Cells(행번호, 2).Text, frm출력.fpS.Cells(행번호, 3).Text, frm출력.fpS.Cells(행번호, 4).Text, frm출력.fpS.Cells(행번호, 5).Text, "", ""})
             Next 행번호
             config.xSMS연동금지 = False
         ElseIf 디엠라벨출력 Then
             config.x외부거래처연동금지 = True
             config.x외부거래처코드 = New ArrayList
-            For 행번호 = 0 To ahfj.fpS.RowCount - 1
-                config.x외부거래처코드.Add(ahfj.fpS.Cells(행번호, ahfj.pos("", True)).Text)
+            For 행번호 = 0 To frm출력.fpS.RowCount - 1
+                config.x외부거래처코드.Add(frm출력.fpS.Cells(행번호, frm출력.pos("", True)).Text)
             Next 행번호
             config.x외부거래처연동금지 = False
         Else
             ' Normal mode shows the sheet with totals, driven by the subtotal options set above.
-            ahfj.P합계표시(ck소계.Checked, False, "배열주기", 0, ck한건소계표시.Checked, 1, ck소계만출력.Checked)
+            frm출력.P합계표시(ck소계.Checked, False, "배열주기", 0, ck한건소계표시.Checked, 1, ck소계만출력.Checked)
         End If
         ' Reached only after the report has been built and handed on.
         ahai = True

@@ -50,7 +50,7 @@ Partial Public Class MISULIST
     ''' This is typed as System.Array, so element type and rank are fixed only by whatever is
     ''' assigned. Reading it needs GetValue or a cast.
     ''' </summary>
-    Private ahak As System.Array
+    Private a필드정의 As System.Array
     Private ahal As String
     Private aham As String
     Private ahan As Integer
@@ -59,8 +59,8 @@ Partial Public Class MISULIST
     ''' String fields start as Nothing, not as an empty string. Code comparing or measuring them
     ''' must allow for Nothing.
     ''' </summary>
-    Private ahap As String
-    Private ahaq As String
+    Private c열변경설정키 As String
+    Private c제목설정키 As String
     Private ahar As Integer
     Private ahas As String
     Private ahat As String
@@ -73,7 +73,7 @@ Partial Public Class MISULIST
     ''' </summary>
     Private ahax() As String
     Private ahay() As Integer
-    Private ahaz As String
+    Private sql조회 As String
     Private ahba As String
     Private ahbb As String
     Private ahbc As String
@@ -97,7 +97,7 @@ Partial Public Class MISULIST
     Private ahea, aheb, ahec, ahed, ahee, ahef, aheg, aheh, ahei, ahej As Decimal
     Private ahek, ahel, ahem, ahen, aheo, ahep, aheq, aher, ahes, ahet As Decimal
     Private aheu As Decimal
-    Private ahev, ahew, ahex, ahey, ahez, ahfa, ahfb, ahfc, ahfd, ahfe As String
+    Private ahev, c당월, c전월, c전전월, c3개월전월, c4개월전월, ahfb, ahfc, ahfd, ahfe As String
     Private ahff As Integer
     Private ahfg, ahfh As Decimal
     ''' <summary>
@@ -107,7 +107,7 @@ Partial Public Class MISULIST
     ''' <summary>
     ''' Holds a reference to one frmPRINT instance. It also starts as Nothing.
     ''' </summary>
-    Private ahfj As frmPRINT
+    Private frm출력 As frmPRINT
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
