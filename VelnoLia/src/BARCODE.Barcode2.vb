@@ -360,7 +360,7 @@ Partial Public Class BARCODE
 
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            Call asu()
+            Call F그리드정의()
 
         End If
         frm.Dispose()

@@ -4,11 +4,11 @@ Partial Public Class BARCODE
 
     ''' <summary>
     ''' Builds the main product grid, the auxiliary grid and the customer grid. It does nothing when
-    ''' 수식보기() returns True, whereas rd본지점_CheckedChanged and asz do their work only when it
+    ''' 수식보기() returns True, whereas rd본지점_CheckedChanged and F라벨그리드초기화 do their work only when it
     ''' returns True. The grids' field tables must be filled before fp정의 is called on them, and
     ''' column positions are then looked up by name through pos.
     ''' </summary>
-    Private Sub asu()
+    Private Sub F그리드정의()
         If 수식보기() Then Return
         Dim cb As FarPoint.Win.Spread.CellType.CheckBoxCellType
         Dim nu As FarPoint.Win.Spread.CellType.NumberCellType
@@ -381,7 +381,7 @@ Partial Public Class BARCODE
         lst지점.ListViewItemSorter = New util.ListViewItemComparer(e.Column)
         lst지점.Sort()
     End Sub
-    Private Sub asz()
+    Private Sub F라벨그리드초기화()
         ' 빈라벨 starts at 0 and counts up across the nested loop at the end.
         Dim 빈라벨 As Integer
         If 수식보기() Then

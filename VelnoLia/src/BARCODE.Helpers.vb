@@ -1,7 +1,7 @@
 Partial Public Class BARCODE
 
     ''' <summary>
-    ''' The text the empty label cells of the whole-sheet grid show before a number (asz fills the
+    ''' The text the empty label cells of the whole-sheet grid show before a number (F라벨그리드초기화 fills the
     ''' same cells with the same prefix).
     ''' </summary>
     Private Const sp As String = "빈라벨"

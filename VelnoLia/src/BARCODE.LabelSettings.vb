@@ -242,7 +242,7 @@ Partial Public Class BARCODE
     ''' Fills the print grid with one row per remembered code found in the query result. It also
     ''' picks the price column, derives price texts and recounts the print total at the end.
     ''' </summary>
-    Private Sub atk()
+    Private Sub F기억품목채우기()
         If Functions.잠금처리(496) = False Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor

@@ -28,7 +28,7 @@ Partial Public Class BARCODE
     Private Sub BARCODE_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim aa As String = ""
         ' Geometry is stored as fixed-width text: height in positions 1–4, width in 5–8, top in
-        ' 9–13 and left in 14–18; ass reads it back with the same offsets.
+        ' 9–13 and left in 14–18; F창설정읽기 reads it back with the same offsets.
         aa = "" : aa = aa & drSTR(Me.Height, 4) : aa = aa & drSTR(Me.Width, 4) : aa = aa & drSTR(Me.Top, 5) : aa = aa & drSTR(Me.Left, 5)
         ' Settings are written only when the new string differs from the one loaded at startup, so
         ' an unchanged window causes no write.
@@ -58,11 +58,11 @@ Partial Public Class BARCODE
         If asl <> aa Then cfg(asj, aa)
 
         ' Column widths of the main grid and the trade grid are saved under their own keys, using
-        ' the width arrays F폭디자인 filled in asu.
+        ' the width arrays F폭디자인 filled in F그리드정의.
         F폭저장(fpS, 주폭키, 주폭목록)
         F폭저장(Fp거래S, 거래폭키, 거래폭목록)
     End Sub
-    Private Sub ass()
+    Private Sub F창설정읽기()
         ' An empty stored value falls back to the default aqz, so SUBS below always reads from a
         ' string in the same layout.
         arb = cfgRead(ara, aqz, "") : If arb.Trim = "" Then arb = aqz
@@ -77,7 +77,7 @@ Partial Public Class BARCODE
     End Sub
     Private Sub BARCODE_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Geometry is restored before any control is set up.
-        ass()
+        F창설정읽기()
         btcode39테스트.Visible = BooIF(config.xJIGWON = "ixnefen" Or config.xJIGWON = "solvenix", True, False)
 
         Me.KeyPreview = True
@@ -93,7 +93,7 @@ Partial Public Class BARCODE
         cb바코드1_정렬3.DataSource = ase.Clone : cb바코드1_정렬4.DataSource = ase.Clone : cb바코드1_정렬5.DataSource = ase.Clone
         cb바코드2_수평정렬.DataSource = ase.Clone : cb바코드2_수직정렬.DataSource = asf.Clone
         Fp2.Visible = False
-        asu()
+        F그리드정의()
         If config.cfgFCOLOR = 0 Then
             fpS.ActiveSkin = BlackSkin : Me.BackColor = System.Drawing.SystemColors.Control
         Else
@@ -133,20 +133,20 @@ Partial Public Class BARCODE
         If F특수업종(49) = False Then bt전용프린터1.Enabled = False
         If F특수업종(5) = False Then bt전용프린터2.Enabled = False
 
-        asz()
+        F라벨그리드초기화()
         If al품목코드기억.Count > 0 Then
             ' Item codes take precedence, so the external-production branch runs only when no item
             ' codes are held.
-            atk()
+            F기억품목채우기()
         ElseIf al출력사항외부제작.Count > 0 Then
-            ' The configured value picks atl for 5, atm for 7 and atn for any other value.
+            ' The configured value picks F외부제작수정채우기 for 5, F외부제작입고채우기 for 7 and F외부제작채우기 for any other value.
             Select Case cfg숫자(sCFGSQL1_BARCODE1, "외부제작SW", "")
                 Case 5
-                    atl()
+                    F외부제작수정채우기()
                 Case 7
-                    atm()
+                    F외부제작입고채우기()
                 Case Else
-                    atn()
+                    F외부제작채우기()
             End Select
         End If
 

@@ -11,7 +11,7 @@ Partial Public Class BARCODE
     ''' 4, and finally calls 사업장출력. Each entry must hold at least 20 elements, because element 19 is
     ''' read.
     ''' </summary>
-    Private Sub ato(ByVal conn As OleDb.OleDbConnection, ByVal row As Integer, ByVal idx As Integer)
+    Private Sub F외부제작행출력(ByVal conn As OleDb.OleDbConnection, ByVal row As Integer, ByVal idx As Integer)
         ' With this command-line flag present, the row is left untouched and 사업장출력 is not called.
         If CmdArgs.Contains("UseVanIValve") Then
             Return

@@ -5,7 +5,7 @@ Partial Public Class BARCODE
 
     Private asg As fp유틸
 
-    Private Sub atl()
+    Private Sub F외부제작수정채우기()
 
         ' The check comes before the grid is cleared, so a denied user keeps the previous rows.
         If enFormSec.FormSecRead(FORM_NAME, CTRL_NAME, "출력_수정") = "False" Then Exit Sub
@@ -16,7 +16,7 @@ Partial Public Class BARCODE
 
         '컨넥션생성후 오픈
         Dim Conn As New OleDbConnection(config.ConnStr)
-        ' One connection serves every ItemReadFast and ato call for all items.
+        ' One connection serves every ItemReadFast and F외부제작행출력 call for all items.
         Conn.Open()
         Try
 
@@ -54,7 +54,7 @@ Partial Public Class BARCODE
                 If j = 2 Or inqtyCNT > 0 Then
                     Me.fpS.RowCount += 1
                     Temprowindex = Me.fpS.RowCount - 1
-                    ato(Conn, Temprowindex, i)
+                    F외부제작행출력(Conn, Temprowindex, i)
                 End If
 
                 If j = 2 Then
@@ -73,12 +73,12 @@ Partial Public Class BARCODE
             Conn.Close()
         End Try
 
-        ' atl and atm call qty변동 once the grid is filled. atn does not.
+        ' F외부제작수정채우기 and F외부제작입고채우기 call qty변동 once the grid is filled. F외부제작채우기 does not.
         qty변동()
 
     End Sub
 
-    Private Sub atm()
+    Private Sub F외부제작입고채우기()
 
         If enFormSec.FormSecRead(FORM_NAME, CTRL_NAME, "출력_입고") = "False" Then Exit Sub
 
@@ -102,7 +102,7 @@ Partial Public Class BARCODE
             qty = al출력사항외부제작(i)(5)
             Dim code As Integer = al출력사항외부제작(i)(4)
 
-            ' The pack size comes from ItemLOT.FLD_포장k, not the FLD_물푸k field that atl reads.
+            ' The pack size comes from ItemLOT.FLD_포장k, not the FLD_물푸k field that F외부제작수정채우기 reads.
             minPOKqty = ItemUT.ItemReadFast(Conn, ItemLOT.FLD_포장k, code, False, False)
             TTTDe.Decoding(ItemUT.ItemReadFast(Conn, FLD_lotB, code, False, False))
             Dim Lotqty As Decimal
@@ -154,7 +154,7 @@ Partial Public Class BARCODE
 
                 Me.fpS.RowCount += 1
                 Temprowindex = Me.fpS.RowCount - 1
-                ato(Conn, Temprowindex, i)
+                F외부제작행출력(Conn, Temprowindex, i)
                 Me.fpS.Cells(Temprowindex, asg.pos(FLD_QTY_CNT, True, True)).Text = 1
                 ' Every row gets minPOKqty here. The capped TmpQty is used only in the lot barcode
                 ' text.
@@ -183,7 +183,7 @@ Partial Public Class BARCODE
     ''' <summary>
     ''' Adds one row per item, with no permission check and no quantity split.
     ''' </summary>
-    Private Sub atn()
+    Private Sub F외부제작채우기()
 
         Me.fpS.RowCount = 0
 
@@ -198,7 +198,7 @@ Partial Public Class BARCODE
 
             Me.fpS.RowCount += 1
             Temprowindex = Me.fpS.RowCount - 1
-            ato(Conn, Temprowindex, i)
+            F외부제작행출력(Conn, Temprowindex, i)
 
         Next
 

@@ -26,7 +26,7 @@ Partial Public Class BARCODE
     ''' Once the file is closed, a file is copied and the printing program is started, or a message
     ''' is shown when it is missing.
     ''' </summary>
-    Private Sub aue(ByVal a As Object, ByVal b As System.EventArgs) Handles Tag발행기.Click
+    Private Sub Tag발행기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles Tag발행기.Click
         If ifP(540) Then
             Dim cmpNAME As String = gl(108560)
             Dim com1 As OleDbDataAdapter, cnn1 As OleDbConnection
