@@ -66,7 +66,7 @@ Partial Public Class BriveLix
         al독립폼.Add(New Object() {출력폼, ""})
         ' The wait cursor is not reset within this handler.
         Me.Cursor = Cursors.WaitCursor
-        adel()
+        F증감현황()
     End Sub
 
 

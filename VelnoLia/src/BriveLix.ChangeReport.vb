@@ -11,7 +11,7 @@ Partial Public Class BriveLix
 	''' whose 지점 is in adcl are totalled in N2 and all others in N1. Every block, including the sum
 	''' block, also adds into n월합계 and n전월합계, which fill the grand total last.
 	''' </summary>
-	Private Sub adel() '증감현황(1보)
+	Private Sub F증감현황() '증감현황(1보)
 		
 		Dim YY As String
 		Dim YY전 As String
@@ -52,7 +52,7 @@ Partial Public Class BriveLix
 		adcp = 0
 		
 		If rd증감현황_닛세이.Checked Then
-			addx("")
+			작업제목표시("")
 			' Blanks the header captions and column labels 3, 6 and 10 on myFp증감_Sheet1 before
 			' that sheet's properties are copied onto the print grid further down.
 			myFp증감_Sheet1.ColumnHeader.Cells.Get(1, 3).Value = ""
@@ -62,7 +62,7 @@ Partial Public Class BriveLix
 			myFp증감_Sheet1.Columns.Get(6).Label = ""
 			myFp증감_Sheet1.Columns.Get(10).Label = ""
 		Else
-			addx("")
+			작업제목표시("")
 			myFp증감_Sheet1.ColumnHeader.Cells.Get(1, 3).Value = ""
 			myFp증감_Sheet1.ColumnHeader.Cells.Get(1, 6).Value = ""
 			myFp증감_Sheet1.ColumnHeader.Cells.Get(1, 10).Value = ""
@@ -98,7 +98,7 @@ Partial Public Class BriveLix
 		If dt.Rows.Count = 0 Then
 			cn.Close()
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
-			Call adeb(False)
+			Call 자료없음진행해제(False)
 			MsgBox("자료가 없습니다.")
 			Exit Sub
 		End If
@@ -114,7 +114,7 @@ Partial Public Class BriveLix
 		If dt.Rows.Count = 0 Then
 			cn.Close()
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
-			Call adeb(False)
+			Call 자료없음진행해제(False)
 			MsgBox("자료가 없습니다.")
 			Exit Sub
 		End If

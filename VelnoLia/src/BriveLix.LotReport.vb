@@ -10,7 +10,7 @@ Partial Public Class BriveLix
     ''' appends six summary rows. adcp is set to 0, 1 and 2 as each stage is reached, and adcq is
     ''' set only at the very end.
     ''' </summary>
-    Private Sub adej()
+    Private Sub F제조번호현황()
         PBar1.Maximum = 3
 
         adcp = 0
@@ -57,11 +57,11 @@ Partial Public Class BriveLix
         da = New OleDbDataAdapter(sSQL, conn)
         dt = New DataTable
         da.Fill(dt)
-        ' With no rows, the cursor is restored, adeb(False) is called and a message is shown
+        ' With no rows, the cursor is restored, 자료없음진행해제(False) is called and a message is shown
         ' before leaving. adcp stays 0, adcq is not set, and no form is created.
         If dt.Rows.Count = 0 Then
             Me.Cursor = Cursors.Arrow
-            adeb(False)
+            자료없음진행해제(False)
             MsgBox("조회할 데이터가 없습니다")
             Exit Sub
         End If

@@ -10,7 +10,7 @@ Partial Public Class BriveLix
     ''' and the upper three total rows. The form fields adcm, addt and addq are overwritten on every
     ''' call. adcq is set only when the sheet has been filled.
     ''' </summary>
-    Private Sub adeh() '월간생산실적/증감현황
+    Private Sub F월간생산실적() '월간생산실적/증감현황
         PBar1.Maximum = 3
         Dim strSQL, strGUBUN, strREF, strREF_ALL As String, iROW, iROW_ALL, iDATE As Integer
         Dim dt As DataTable, i As Integer
@@ -25,9 +25,9 @@ Partial Public Class BriveLix
         ' itself and closes it again afterwards.
         Dim XXCN As New OleDbConnection(ConnStr)
         If rd증감현황_닛세이.Checked Then
-            addx("1. 주조 금일 생산실적")
+            작업제목표시("1. 주조 금일 생산실적")
         Else
-            addx("1. 주조 금일 생산실적(원기준)")
+            작업제목표시("1. 주조 금일 생산실적(원기준)")
         End If
         ' Two query shapes are used. The rd본사 branch joins ITEMCODE exactly, matches jigs by
         ' JIGNAME and takes no jig-name filter. The other branch also computes NETWEIGHT and IFLAG
@@ -82,11 +82,11 @@ Partial Public Class BriveLix
         End If
         dt = New DataTable()
         ADAPTER.Fill(dt)
-        ' On an empty result the cursor is restored and adeb(False) is called. The method then
+        ' On an empty result the cursor is restored and 자료없음진행해제(False) is called. The method then
         ' returns before the sheet is built, so adcq keeps its earlier value.
         If dt.Rows.Count = 0 Then
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
-            adeb(False)
+            자료없음진행해제(False)
             MsgBox("해당자료가 존재하지 않습니다", MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
         End If

@@ -13,14 +13,14 @@ Partial Class BriveLix
     ''' <summary>
     ''' End of a report run that found no rows: busy display off.
     ''' </summary>
-    Private Sub adeb(ByVal is진행 As Boolean)
+    Private Sub 자료없음진행해제(ByVal is진행 As Boolean)
         진행표시(is진행)
     End Sub
 
     ''' <summary>
     ''' Caption of the report section being built; no control of this form shows it.
     ''' </summary>
-    Private Sub addx(ByVal s제목 As String)
+    Private Sub 작업제목표시(ByVal s제목 As String)
     End Sub
 
     ''' <summary>

@@ -46,7 +46,7 @@ Partial Public Class BriveLix
 
         ' Runs after all checks pass and the print window exists; the wait cursor is not reset in
         ' this handler.
-        Call aden()
+        Call F구매수금지출일보()
     End Sub
 
 End Class

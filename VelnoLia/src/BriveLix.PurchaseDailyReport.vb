@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 Partial Public Class BriveLix
 	Inherits System.Windows.Forms.Form
 
-	Private Sub aden()
+	Private Sub F구매수금지출일보()
 
 		' PBar1 gets three steps. adcp goes from 0 to 1 only once data is found, and adcq is set
 		' True only at the very end, so an early exit leaves adcq as it was.
@@ -23,7 +23,7 @@ Partial Public Class BriveLix
 		Dim outPos As Integer
 		Dim saleC1, saleC2, saleC3, saleC4, saleEtc As Decimal
 		Dim retC1, retC2, retC3, retC4, retEtc As Decimal
-		addx("재발행(결제계좌 재정의 전)")
+		작업제목표시("재발행(결제계좌 재정의 전)")
 		If rd본사.Checked = True Then
 			outPos = -1
 		Else
@@ -49,11 +49,11 @@ Partial Public Class BriveLix
 		dtData = New DataTable
 		da.Fill(dtData)
 
-		' With no rows, the connection is closed, the cursor restored and adeb(False) called
+		' With no rows, the connection is closed, the cursor restored and 자료없음진행해제(False) called
 		' before the message, so no print window is created or registered.
 		If dtData.Rows.Count = 0 Then
 			conn.Close() : Me.Cursor = Cursors.Arrow
-			adeb(False)
+			자료없음진행해제(False)
 			MsgBox("데이타가 없습니다")
 			Exit Sub
 		End If

@@ -233,10 +233,10 @@ Partial Public Class BriveLix
         F예약설정(True)
 
         ' The preview form is created after F예약설정 has reset adcq, and is registered in
-        ' config.al독립폼 before adeh starts the work.
+        ' config.al독립폼 before F월간생산실적 starts the work.
         addq = New frmPRINT
         config.al독립폼.Add(New Object() {addq, ""})
         Me.Cursor = Cursors.WaitCursor
-        adeh()
+        F월간생산실적()
     End Sub
 End Class

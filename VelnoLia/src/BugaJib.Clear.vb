@@ -85,9 +85,9 @@ Partial Public Class BugaJib
 
 #Region " 합계표 "
     ''' <summary>
-    ''' Starts every list of the totals sheet (bmn) empty, so a second run does not add to the first.
+    ''' Starts every list of the totals sheet (F합계표작성) empty, so a second run does not add to the first.
     ''' </summary>
-    Private Sub bmi()
+    Private Sub F합계표초기화()
         biq = New ArrayList : bir = New ArrayList : bis = New ArrayList : bit = New ArrayList : biu = New ArrayList : biv = New ArrayList : biw = New ArrayList : bix = New ArrayList
         biy = New ArrayList : biz = New ArrayList : bja = New ArrayList : bjb = New ArrayList : bjc = New ArrayList : bjd = New ArrayList : bje = New ArrayList : bjf = New ArrayList
         bjg = New ArrayList : bjh = New ArrayList : bji = New ArrayList : bjj = New ArrayList : bjk = New ArrayList : bjl = New ArrayList : bjm = New ArrayList : bjn = New ArrayList

@@ -3,7 +3,7 @@ Imports dzNet
 Partial Public Class BugaJib
     Inherits System.Windows.Forms.Form
 
-    Private Sub bmo()
+    Private Sub F전자계산서읽기()
         Dim SQL As String
 
         Dim bi As Integer

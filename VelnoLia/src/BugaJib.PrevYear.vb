@@ -12,7 +12,7 @@ Partial Public Class BugaJib
     ''' Moves both pickers back a year, rebuilding each date from the first four characters of dt1's
     ''' formatted date plus "-10-15".
     ''' </summary>
-    Private Sub bnd(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전년.Click
+    Private Sub bt전년_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전년.Click
         ' Any error is silently dropped; if the second assignment fails, dt1 keeps its new value.
         Try
             dt1.Value = CTOD(drLEFT(DTOC(dt1.Value.AddYears(-1), False, 0), 4) & "-10-15")

@@ -22,7 +22,7 @@ Partial Public Class BugaJib
     End Sub
 
     ''' <summary>
-    ''' Nothing in the pieces says which slips these read: the lists stay as File_Clear / bmi left them.
+    ''' Nothing in the pieces says which slips these read: the lists stay as File_Clear / F합계표초기화 left them.
     ''' </summary>
     Private Sub file_read1()
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class BugaJib
     ''' <summary>
     ''' When the button is clicked, the two picked dates are formatted into strings,
     ''' config.DemoCheck may stop the run, and otherwise Fctr(True) is called, the checkbox and flag
-    ''' fields are set, and bmn starts on a new thread.
+    ''' fields are set, and F합계표작성 starts on a new thread.
     ''' </summary>
     Dim bhu As String
     Dim bhv As String
@@ -32,7 +32,7 @@ Partial Public Class BugaJib
         ' The checkbox is read here, on the UI thread, before the worker thread starts.
         bma = ck전자계산서용.Checked
         blz = True
-        blv = New System.Threading.Thread(AddressOf bmn)
+        blv = New System.Threading.Thread(AddressOf F합계표작성)
         blv.Start()
 
     End Sub

@@ -14,11 +14,11 @@ Partial Public Class BugaJib
     ''' is sorted. When blz is False, blo alone is printed as a totals sheet; otherwise both forms
     ''' go to k_hap, and blx is set only when this whole path completes.
     ''' </summary>
-    Private Sub bmn()
+    Private Sub F합계표작성()
         Me.Cursor = Cursors.WaitCursor
         lb상태.Text = "부가가치세신고서 마감중..."
-        ' bmi runs before any period text or form is built.
-        Call bmi()
+        ' F합계표초기화 runs before any period text or form is built.
+        Call F합계표초기화()
         ' blj is 1 only when WORK matches that exact string; any other value, including an empty
         ' one, gives 2.
         If WORK = "법인고정자산" Then blj = 1 Else blj = 2
@@ -70,9 +70,9 @@ Partial Public Class BugaJib
         blp.spEXTEND = blo.spEXTEND
         blp.fp정의(True, True)
 
-        ' The list counts used below are read only after bmk, bmo and bmp have run.
+        ' The list counts used below are read only after bmk, F전자계산서읽기 and bmp have run.
         Call bmk()
-        Call bmo()
+        Call F전자계산서읽기()
         Call bmp()
         lb상태.Text = "데이타 출력중...!!!!"
         ' blw is the running progress count, and every loop below adds one per entry. The maximum

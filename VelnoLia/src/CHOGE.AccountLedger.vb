@@ -8,7 +8,7 @@ Partial Public Class CHOGE
     ''' keeps a running balance in bve. Both passes use the same rules for how each kind of entry
     ''' moves the balance, so a change to one kind has to be made in both Select Case blocks.
     ''' </summary>
-    Private Sub bwl(ByVal prt As frmPRINT)
+    Private Sub F계정원장(ByVal prt As frmPRINT)
         Dim fpIDX As Integer
         ' Starts at zero. It takes the stored opening amount with the monthly totals applied, then
         ' the effect of every entry before the period.

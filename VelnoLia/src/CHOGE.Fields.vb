@@ -4,7 +4,7 @@ Partial Public Class CHOGE
     Inherits System.Windows.Forms.Form
 
 #Region "출력 작업변수"
-    '원장(bwk) 작업변수: 명령, 리더, 행번호, 누계
+    '원장(F현금원장) 작업변수: 명령, 리더, 행번호, 누계
     Dim bd As OleDbCommand
     Dim BB2 As OleDbDataReader
     Dim sql3, sql4 As String
@@ -16,7 +16,7 @@ Partial Public Class CHOGE
     Dim hjasungDebt, hjasungMoney As Integer
     Dim hjasungJewhan, hjasungPgubun As String
 
-    '대차대조표(bwl) 작업변수
+    '대차대조표(F계정원장) 작업변수
     Dim mgr30 As New OleDbConnection(config.ConnStr)
     Dim bvf As String                           '쿼리문
     Dim bvh As ArrayList                        '읽은 전표

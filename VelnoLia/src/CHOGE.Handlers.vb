@@ -214,7 +214,7 @@ Partial Public Class CHOGE
             ' columns for cash-by-item, 6 for cash and 7 for ledger or general account.
             o.spFIELD = New String(,) {{"", "", ""}, {"", "", ""}, {"", "", ""}, {"", "", ""}, {"", "", ""}, {"", xxPICEA, ""}, {"", xxPICPR, ""}, {"", xxPICGUM, "입금"}, {"", xxPICGUM, "출금"}, {"", xxPICGUM, "잔액"}}
             o.fp정의(True, True)
-            bwk(o)
+            F현금원장(o)
         Else
             If rd현금.Checked = True Then
                 o.c환경폭디폴트 = ""
@@ -222,7 +222,7 @@ Partial Public Class CHOGE
                 o.Title = o.Text
                 o.spFIELD = New String(,) {{"", "", ""}, {"", "", ""}, {"", "", ""}, {"", xxPICGUM, "입금"}, {"", xxPICGUM, "출금"}, {"", xxPICGUM, "잔액"}}
                 o.fp정의(True, True)
-                bwk(o)
+                F현금원장(o)
             Else
                 If rd자금출납부.Checked = True Then
                     ' This branch sets none of o's layout here and leaves it to F자금출납부.
@@ -239,7 +239,7 @@ Partial Public Class CHOGE
                     End If
                     o.spFIELD = New String(,) {{"", "", ""}, {"", "", ""}, {"", "", ""}, {"", "", ""}, {"", xxPICGUM, "입금>출금"}, {"", xxPICGUM, "출금>입금"}, {"", xxPICGUM, "잔액"}}
                     o.fp정의(True, True)
-                    bwl(o)
+                    F계정원장(o)
                 End If
             End If
         End If

@@ -12,7 +12,7 @@ Partial Public Class CHOGE
     ''' the form. Working values such as bd, BB2, rrr, rrrr, wwvv and the hjasung fields are
     ''' class-level and are assigned here before they are read.
     ''' </summary>
-    Private Sub bwk(ByVal a As frmPRINT)
+    Private Sub F현금원장(ByVal a As frmPRINT)
         Dim rt, rt1, rt222, rt333 As Decimal
         Dim kwamok, kwamok1, kwamok2, jaengidon, jaengidon2, mgumax, mgumax2, mgubun, mgubun2, strt As String
         Dim excode2, excode1, excode2k2, mgusu, mgusu1, mgusu2, mid, mchasu, nn, idx, x2, yy2 As Integer

@@ -1,12 +1,12 @@
 Partial Public Class CHUNGU
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' cck does nothing while this flag is False, so it controls whether ck오늘 changes reset the
+    ''' ck오늘_CheckedChanged does nothing while this flag is False, so it controls whether ck오늘 changes reset the
     ''' pickers.
     ''' </summary>
     Dim cbr As Boolean
 
-    Private Sub cck(ByVal a As Object, ByVal b As System.EventArgs) Handles ck오늘.CheckedChanged
+    Private Sub ck오늘_CheckedChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles ck오늘.CheckedChanged
         If cbr = False Then Exit Sub
 
         dt1.Format = DateTimePickerFormat.Custom : dt1.CustomFormat = "yyyy/MM/dd"
@@ -31,7 +31,7 @@ Partial Public Class CHUNGU
 
     End Sub
 
-    Private Sub ccl(ByVal a As Object, ByVal b As System.EventArgs) Handles bt오늘.Click
+    Private Sub bt오늘_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt오늘.Click
         dt1.Value = Today
         dt2.Value = Today
     End Sub
@@ -39,7 +39,7 @@ Partial Public Class CHUNGU
     ''' <summary>
     ''' The range comes from config.x가상시계, not from Today.
     ''' </summary>
-    Private Sub ccm(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금월.Click
+    Private Sub bt금월_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금월.Click
         Try
             dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(config.x가상시계)))
@@ -52,7 +52,7 @@ Partial Public Class CHUNGU
     ''' The step back starts from dt1's current value, so each click moves one more month back. dt2
     ''' is computed from the dt1 just set, so the two assignments must stay in this order.
     ''' </summary>
-    Private Sub ccn(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전월.Click
+    Private Sub bt전월_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전월.Click
         Try
             dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddMonths(-1)), 8) & "01")
             dt2.Value = util.CTOD(util.ENDDAY(util.DTOC(dt1.Value)))
@@ -65,7 +65,7 @@ Partial Public Class CHUNGU
     ''' DayOfWeek counts Sunday as 0. If dt1 is a Wednesday (dow 3), dt1 moves back 10 days to the
     ''' previous week's Sunday, and dt2 becomes the Saturday six days later.
     ''' </summary>
-    Private Sub cco(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전주.Click
+    Private Sub bt전주_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전주.Click
         Dim dow As Integer = dt1.Value.DayOfWeek
 
         Try
@@ -76,7 +76,7 @@ Partial Public Class CHUNGU
 
     End Sub
 
-    Private Sub ccp(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전일.Click
+    Private Sub bt전일_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전일.Click
         Try
             dt1.Value = util.CTOD(util.DTOC(dt1.Value.AddDays(-1)))
             dt2.Value = dt1.Value
@@ -88,7 +88,7 @@ Partial Public Class CHUNGU
     ''' If config.x가상시계 is a Thursday (dow 4), the range runs from 4 days before it to 2 days after,
     ''' Sunday through Saturday.
     ''' </summary>
-    Private Sub ccq(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금주.Click
+    Private Sub bt금주_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금주.Click
         Dim dow As Integer = config.x가상시계.DayOfWeek
 
         Try
@@ -98,7 +98,7 @@ Partial Public Class CHUNGU
         End Try
     End Sub
 
-    Private Sub ccr(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금년.Click
+    Private Sub bt금년_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt금년.Click
         Try
             dt1.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0)), 4) & "-01-01")
             dt2.Value = util.CTOD(util.drLEFT(util.DTOC(config.x가상시계.AddYears(0)), 4) & "-12-31")
@@ -110,7 +110,7 @@ Partial Public Class CHUNGU
     ''' <summary>
     ''' dt2 reads the already-updated dt1, so both dates fall in the same year.
     ''' </summary>
-    Private Sub ccs(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전년.Click
+    Private Sub bt전년_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt전년.Click
         Try
             dt1.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value.AddYears(-1)), 4) & "-01-01")
             dt2.Value = util.CTOD(util.drLEFT(util.DTOC(dt1.Value), 4) & "-12-31")
@@ -121,7 +121,7 @@ Partial Public Class CHUNGU
     ''' <summary>
     ''' Both item-line controls follow the checkbox's Checked state.
     ''' </summary>
-    Private Sub cct(ByVal a As Object, ByVal b As System.EventArgs) Handles ck항목9개고정.CheckedChanged
+    Private Sub ck항목9개고정_CheckedChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles ck항목9개고정.CheckedChanged
         lb품목줄수.Visible = ck항목9개고정.Checked
         tb품목줄수.Visible = ck항목9개고정.Checked
     End Sub

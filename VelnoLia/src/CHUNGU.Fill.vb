@@ -9,7 +9,7 @@ Partial Public Class CHUNGU
 	''' the last row filter and returns True, with the byv…bzz totals and bzb/bzc set as side
 	''' effects.
 	''' </summary>
-	Private Function ccj() As Boolean
+	Private Function F청구내역채우기() As Boolean
 		Dim iBUNRU As Integer
 		Dim FLD As String
 		Dim dSUM1 As Decimal

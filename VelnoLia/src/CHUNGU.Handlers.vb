@@ -71,7 +71,7 @@ Partial Public Class CHUNGU
         End If
 
 
-        If ccj() = False Then Cursor = Cursors.Arrow : Exit Sub
+        If F청구내역채우기() = False Then Cursor = Cursors.Arrow : Exit Sub
 
         Dim fp0 As New FarPoint.Win.Spread.SheetView
         cbe = New frmPRINT
