@@ -69,10 +69,10 @@ Partial Public Class Cilutil
         Dim 전표입고가, 매입단가 As Decimal
         Dim is입고포함 As Boolean
         Dim oConn As OleDbConnection
-        ' wsw gives the number of logical entries and wsx gives each entry's grid row. In 전체입력
+        ' F입력행수 gives the number of logical entries and F입력첫행 gives each entry's grid row. In 전체입력
         ' mode each entry spans two grid rows and is read from the even one.
-        For i = 0 To wsw() - 1
-            전표구분 = CInt(oTio.fpS.Cells(wsx(i), oTio.f.pos("구분", True, True)).Value)
+        For i = 0 To F입력행수() - 1
+            전표구분 = CInt(oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("구분", True, True)).Value)
             If 전표구분 = 2 Or 전표구분 = 4 Or 전표구분 = 23 Then
                 is입고포함 = True
                 Exit For
@@ -84,10 +84,10 @@ Partial Public Class Cilutil
         ' One connection serves every lookup in the loop and is closed on both return paths.
         oConn = New OleDbConnection(ConnStr)
         oConn.Open()
-        For i = 0 To wsw() - 1
-            전표구분 = CInt(oTio.fpS.Cells(wsx(i), oTio.f.pos("구분", True, True)).Value)
-            품목코드 = CInt(oTio.fpS.Cells(wsx(i), oTio.f.pos("품목코드", True, True)).Value)
-            전표입고가 = CDec(oTio.fpS.Cells(wsx(i), oTio.f.pos("입고", True, True)).Value)
+        For i = 0 To F입력행수() - 1
+            전표구분 = CInt(oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("구분", True, True)).Value)
+            품목코드 = CInt(oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("품목코드", True, True)).Value)
+            전표입고가 = CDec(oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("입고", True, True)).Value)
             ' Rows whose 품목코드 is 0 or below are skipped even when the 구분 matches.
             If 품목코드 > 0 AndAlso (전표구분 = 2 Or 전표구분 = 4 Or 전표구분 = 23) Then
                 매입단가 = ItemReadFast(oConn, "매입단가", 품목코드, True, False)
@@ -153,17 +153,17 @@ Partial Public Class Cilutil
             End If
         Next
 
-        For i = 0 To wsw() - 1
-            전표구분 = oTio.fpS.Cells(wsx(i), oTio.f.pos("구분", True, True)).Value
-            품목코드 = oTio.fpS.Cells(wsx(i), oTio.f.pos("품목코드", True, True)).Value
-            입고처코드 = oTio.fpS.Cells(wsx(i), oTio.f.pos("입고처", True, True)).Value
+        For i = 0 To F입력행수() - 1
+            전표구분 = oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("구분", True, True)).Value
+            품목코드 = oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("품목코드", True, True)).Value
+            입고처코드 = oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("입고처", True, True)).Value
 
             ' In 전체입력 mode the numeric 출고 cell is used. Otherwise the 수량 cell's text is parsed
             ' with drVAL.
             If oTio.is전체입력 = True Then
-                전표수량 = oTio.fpS.Cells(wsx(i), oTio.f.pos("출고", True, True)).Value
+                전표수량 = oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("출고", True, True)).Value
             Else
-                전표수량 = drVAL(oTio.fpS.Cells(wsx(i), oTio.f.pos("수량", True, True)).Text, True)
+                전표수량 = drVAL(oTio.fpS.Cells(F입력첫행(i), oTio.f.pos("수량", True, True)).Text, True)
             End If
 
             is대상 = True '대상여부 설정
@@ -231,7 +231,7 @@ Partial Public Class Cilutil
     ''' <summary>
     ''' Each entry spans two grid rows in 전체입력 mode, so the logical count is half of RowCount.
     ''' </summary>
-    Private Function wsw() As Integer
+    Private Function F입력행수() As Integer
         If oTio.is전체입력 = True Then
             Return oTio.fpS.RowCount / 2
         Else
@@ -243,7 +243,7 @@ Partial Public Class Cilutil
     ''' Maps entry a to its first grid row. For example, entry 3 maps to row 6 in 전체입력 mode and to
     ''' row 3 otherwise.
     ''' </summary>
-    Private Function wsx(ByVal a As Integer) As Integer
+    Private Function F입력첫행(ByVal a As Integer) As Integer
         If oTio.is전체입력 = True Then
             Return a * 2
         Else
@@ -252,9 +252,9 @@ Partial Public Class Cilutil
     End Function
     ''' <summary>
     ''' Maps entry a to its second grid row, so entry 3 maps to row 7 in 전체입력 mode. In the other
-    ''' mode it gives the same row as wsx.
+    ''' mode it gives the same row as F입력첫행.
     ''' </summary>
-    Private Function wsy(ByVal a As Integer) As Integer
+    Private Function F입력둘째행(ByVal a As Integer) As Integer
         If oTio.is전체입력 = True Then
             Return (a * 2) + 1
         Else

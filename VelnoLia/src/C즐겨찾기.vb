@@ -8,7 +8,7 @@ Public Class C즐겨찾기
 
     ''' <summary>
     ''' Fills the menu icon array slot by slot: first it collects every numbered icon resource that
-    ''' exists, then it maps each 1-based slot number through dcc or dcd to a resource number and
+    ''' exists, then it maps each 1-based slot number through F공통아이콘번호 or F업종아이콘번호 to a resource number and
     ''' takes that icon, using a blank icon when no resource matches; finally it loads the weather
     ''' icons and labels.
     ''' </summary>
@@ -75,20 +75,20 @@ Public Class C즐겨찾기
             ' Both functions take the 1-based slot number and return the 1-based resource number
             ' whose icon the slot should show.
             If MAINWORK = "공통" Then
-                mydrnet = dcc(i + 1)
+                mydrnet = F공통아이콘번호(i + 1)
 
             Else
-                mydrnet = dcd(i + 1)
+                mydrnet = F업종아이콘번호(i + 1)
 
             End If
 
-            ' This holds when slot i+1 maps to resource number i, e.g. dcd(21)=20 at i=20, and the
+            ' This holds when slot i+1 maps to resource number i, e.g. F업종아이콘번호(21)=20 at i=20, and the
             ' slot then copies the icon already placed in slot 19; that works only because the
             ' loop runs upward.
             If i = mydrnet Then
                 img아이콘배열(i) = img아이콘배열(mydrnet - 1)
             Else
-                ' Example: dcd(42)=40 at i=41, so the icon stored under resource number 40 is
+                ' Example: F업종아이콘번호(42)=40 at i=41, so the icon stored under resource number 40 is
                 ' looked up; if that number was never found, the slot stays empty after the ReDim.
                 b = a2.IndexOf(mydrnet)
                 If b > -1 Then
@@ -139,10 +139,10 @@ Public Class C즐겨찾기
 
     ''' <summary>
     ''' Maps slot numbers when MAINWORK is "공통". Some slots are shifted by a fixed amount, e.g.
-    ''' dcc(4)=107 and dcc(13)=25; others are pinned to a shared icon, e.g. 68 to 83 all give 50;
+    ''' F공통아이콘번호(4)=107 and F공통아이콘번호(13)=25; others are pinned to a shared icon, e.g. 68 to 83 all give 50;
     ''' values with no case, such as 16, 42 to 56 or anything above 116, return themselves.
     ''' </summary>
-    Private Function dcc(ByVal a As Integer) As Integer
+    Private Function F공통아이콘번호(ByVal a As Integer) As Integer
 
 
         Select Case a
@@ -243,7 +243,7 @@ Public Class C즐겨찾기
     ''' 161 to 176 give 50 and 131 to 133 give 129; 177 and 178 shift down by two; any unlisted
     ''' value returns itself, so by default a slot shows the icon with its own number.
     ''' </summary>
-    Private Function dcd(ByVal a As Integer) As Integer
+    Private Function F업종아이콘번호(ByVal a As Integer) As Integer
 
 
         Select Case a

@@ -264,9 +264,9 @@ Partial Public Class C카드단말기
                 Return pCardResult
             End If
 
-            ' Request data is built by dch only when the reply starts with "**:000".
+            ' Request data is built by F단말기결과전문 only when the reply starts with "**:000".
             If Mid(rcvSTR.Value, 1, 6) = "**:000" Then
-                StrTmp = dch()
+                StrTmp = F단말기결과전문()
             Else
                 KiccDLL.epDisConnect()
                 Return pCardResult
@@ -307,7 +307,7 @@ Partial Public Class C카드단말기
                     MsgBox("서명이 제대로 받아지지 않았습니다.")
                 End If
 1:
-                StrTmp = dch()
+                StrTmp = F단말기결과전문()
             Else
                 KiccDLL.epDisConnect()
                 Return pCardResult

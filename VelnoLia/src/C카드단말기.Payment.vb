@@ -52,7 +52,7 @@ Partial Public Class C카드단말기
     '' <summary> PROTOCOL 3 - 결제취소 데이터 만들기</summary>
     '' <remarks></remarks>
     ''
-    Private Function ddg() As String
+    Private Function f결제취소데이터() As String
         Dim Temp_str As String
         Temp_str = ""
         Temp_str += GUBUN_schar '상태코드

@@ -6,7 +6,7 @@ Partial Public Class C카드단말기
 #Region "전표인쇄"
     ''' <summary>
     ''' Assembles the whole customer slip as one string of control codes and row text, and hands it
-    ''' to dci in a single call. Amounts come from pCardResult on a first issue, or from pCardInfo
+    ''' to 서명데이터전송 in a single call. Amounts come from pCardResult on a first issue, or from pCardInfo
     ''' when the two disagree or on a reissue, and are negated for cancels and refunds. Item rows,
     ''' deposit and withdrawal totals, VAT and the discount come from the Fps가상전표 sheet, and the
     ''' cash and card subtotals come from slots 2 to 5 of al미니프린터_인쇄정보. One OleDb connection stays
@@ -152,7 +152,7 @@ Partial Public Class C카드단말기
             Dim sResult As String = ""
 
             ' When the KS_PRN setting is non-blank, its trimmed text, passed through 제어_변환,
-            ' becomes the top banner with fixed dcl()/dcp() padding. Otherwise the shorter ddg()
+            ' becomes the top banner with fixed dcl()/dcp() padding. Otherwise the shorter f결제취소데이터()
             ' header is used.
             If cfgRead("KS_PRN", "", "").Trim.Length > 0 Then
                 pPRTDATA = _
@@ -161,7 +161,7 @@ Partial Public Class C카드단말기
                 dcl() & _
                 dcm()
             Else
-                pPRTDATA = ddg() & dcl() & dcm() & dcm()
+                pPRTDATA = f결제취소데이터() & dcl() & dcm() & dcm()
             End If
             al_prt.Add(pPRTDATA)
             ' When the sheet does not exist yet, an empty one is created so every later RowCount
@@ -201,7 +201,7 @@ Partial Public Class C카드단말기
             End If
 
 
-            pPRTDATA = dck() & dcm()
+            pPRTDATA = 제어STX() & dcm()
             al_prt.Add(pPRTDATA)
 
             '상호 대표자 사업자번호 주소행 TELI
@@ -236,7 +236,7 @@ Partial Public Class C카드단말기
             End If
 
 
-            pPRTDATA = dck() & dcm()
+            pPRTDATA = 제어STX() & dcm()
             al_prt.Add(pPRTDATA)
 
 
@@ -302,7 +302,7 @@ Partial Public Class C카드단말기
             End If
 
 
-            pPRTDATA = dck() & dcm()
+            pPRTDATA = 제어STX() & dcm()
             al_prt.Add(pPRTDATA)
 
             Dim s전표A As String
@@ -446,7 +446,7 @@ Partial Public Class C카드단말기
                         al_prt.Add(pPRTDATA)
                     End If
                 End If
-                pPRTDATA = dck() & dcm()
+                pPRTDATA = 제어STX() & dcm()
                 al_prt.Add(pPRTDATA)
 
                 ' By default the VAT figure is the sheet's VAT sum. cfgPOSVAT = 1 replaces it with
@@ -507,7 +507,7 @@ Partial Public Class C카드단말기
                 If InWorkKind = wkd.nWL Or InWorkKind = wkd.xSK_ Then
                     If config.cfgFPJAN = 1 Then
 
-                        pPRTDATA = dck() & dcm()
+                        pPRTDATA = 제어STX() & dcm()
                         al_prt.Add(pPRTDATA)
 
 
@@ -659,7 +659,7 @@ Partial Public Class C카드단말기
                 ' balance is nonzero.
                 If Not d할인금액 = 0 Or Not s포인트 = 0 Or Not d현재포인트 = 0 Then
 
-                    pPRTDATA = dck() & dcm()
+                    pPRTDATA = 제어STX() & dcm()
                     al_prt.Add(pPRTDATA)
                     ' With is포인트누적표시, the balance prints as read. Otherwise the expected balance
                     ' is printed as current − discount + new. For example 1000 − 500 + 200 gives
@@ -682,7 +682,7 @@ Partial Public Class C카드단말기
             ' that is empty is skipped.
             If config.cfgKSINIT >= 1 Then
 
-                pPRTDATA = dck() & dcm()
+                pPRTDATA = 제어STX() & dcm()
                 al_prt.Add(pPRTDATA)
                 If config.cfgFCOMPB1 <> "" Then
                     pPRTDATA = 제어_변환(config.cfgFCOMPB1) & dcm()
@@ -716,7 +716,7 @@ Partial Public Class C카드단말기
                 전표출력명칭 &= ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(350386)
             End If
 
-            pPRTDATA = dck() & dcm()
+            pPRTDATA = 제어STX() & dcm()
             al_prt.Add(pPRTDATA)
             ' The title is padded to 20 columns and the right-hand text to 24, matching the
             ' 44-column width used above.
@@ -849,8 +849,8 @@ Partial Public Class C카드단말기
                 s한줄 &= 부가정보
                 s한줄 &= dcn()
             End If
-            ' The entire slip, with both copies when present, goes to dci as one string.
-            dci(s한줄)
+            ' The entire slip, with both copies when present, goes to 서명데이터전송 as one string.
+            서명데이터전송(s한줄)
             Finally
                 conTran.Close()
             End Try

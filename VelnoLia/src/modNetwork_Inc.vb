@@ -8,7 +8,7 @@ Partial Public Class C카드단말기
     ''' pCardResult. It then picks the work code from CARD_KIND and CARD_WORK and joins every field,
     ''' each through ASPACE at a fixed width, into one message that is logged and returned.
     ''' </summary>
-    Private Function dch() As String
+    Private Function F단말기결과전문() As String
         Dim 거래순번 As FixedLengthString = New FixedLengthString(32)
         KiccDLL.epGetCatSeqNo(거래순번.Value)
         Dim szI As String = 거래순번.Value
@@ -230,7 +230,7 @@ Partial Public Class C카드단말기
     ''' Sends one input named SignData under TranCode 9127; the return code is dropped, and failures
     ''' surface only through Execute거래's message box.
     ''' </summary>
-    Private Sub dci(sSignData As String)
+    Private Sub 서명데이터전송(sSignData As String)
         Dim names As String() = New String(0) {"SignData"}
         Dim InVars As String() = New String(0) {sSignData}
         Dim TranCode As String = "9127"
@@ -300,7 +300,7 @@ Partial Public Class C카드단말기
 
     End Function
 
-    Private Function dck() As String
+    Private Function 제어STX() As String
         Return 제어_변환(eSTX)
     End Function
 
