@@ -5,12 +5,12 @@ Imports System.Xml
 
 Partial Public Class CWeather직원업로드용
     ''' <summary>
-    ''' Downloads the weather service's XML for today (cya) and tomorrow (cyb) and a bank's
+    ''' Downloads the weather service's XML for today (F현재예보_직원업로드용) and tomorrow (F내일예보_직원업로드용) and a bank's
     ''' exchange-rate page (F환율정보_직원업로드용), reduces each to summary text, and stores the raw text
     ''' through WriteXML서버 on the given connection. Results are handed back through shared fields
     ''' rather than return values: cws holds the weather line, cww the rate timestamp, cwy the coded
     ''' rate entries and cwx those entries joined. cxh receives error messages, and cxs is only ever
-    ''' appended to, so it grows across calls to cyb. Both weather methods reset cws at the start,
+    ''' appended to, so it grows across calls to F내일예보_직원업로드용. Both weather methods reset cws at the start,
     ''' so a caller must read cws after one weather call before making the next.
     ''' </summary>
     Dim cws, cww, cwx As String
@@ -25,7 +25,7 @@ Partial Public Class CWeather직원업로드용
     ''' temperature and humidity line in cws. Returns False when the reply is empty, too short or
     ''' fails to parse.
     ''' </summary>
-    Private Function cya(ByVal a As OleDbConnection) As Boolean
+    Private Function F현재예보_직원업로드용(ByVal a As OleDbConnection) As Boolean
         Dim c1, c2, c3, c4 As String
 
         Dim aa As XmlNodeList
@@ -102,9 +102,9 @@ Partial Public Class CWeather직원업로드용
     ''' <summary>
     ''' Gets tomorrow's forecast from a copy stored under an hour-stamped key when there is one,
     ''' downloads it when there is not, and otherwise falls back to older stored keys. The parsed
-    ''' line goes to cws in the same way as in cya.
+    ''' line goes to cws in the same way as in F현재예보_직원업로드용.
     ''' </summary>
-    Private Function cyb(ByVal a As OleDbConnection) As Boolean
+    Private Function F내일예보_직원업로드용(ByVal a As OleDbConnection) As Boolean
         Dim c1, c2, c3, c4 As String
 
         Dim aa As XmlNodeList

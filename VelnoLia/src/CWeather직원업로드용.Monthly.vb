@@ -9,7 +9,7 @@ Partial Public Class CWeather직원업로드용
 	''' only after the received XML has been passed to WriteXML서버; every early exit returns False
 	''' without saving.
 	''' </summary>
-	Private Function cxv(ByVal conAccess As OleDb.OleDbConnection, ByVal strFromDate As String) As Boolean
+	Private Function F월간날씨_직원업로드용(ByVal conAccess As OleDb.OleDbConnection, ByVal strFromDate As String) As Boolean
         Dim strATCODE, strTmp, strDIVIDE As String
         Dim strCODE, strCODE3, strCARNO, strNAME, strNAMEKOR, strNAMEENG As String
         Dim ArryQUERY() As String

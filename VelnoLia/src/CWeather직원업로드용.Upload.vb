@@ -16,7 +16,7 @@ Partial Public Class CWeather직원업로드용
     ''' downloading otherwise, then fills cwi, cwt, cwu and cwv; returns False on any parse error or
     ''' when fewer than ten items arrive.
     ''' </summary>
-    Private Function cxt(ByVal DBX As OleDb.OleDbConnection, ByVal REGIONID As String) As Boolean
+    Private Function F오늘예보_직원업로드용(ByVal DBX As OleDb.OleDbConnection, ByVal REGIONID As String) As Boolean
         Dim dataNum As String
         Dim dataAqua As String
         Dim dataDate As String

@@ -117,12 +117,12 @@ Partial Public Class CWeather직원업로드용
 
             F현재날씨XML_직원업로드용_초단기실황(HostConn, 지역)
             F현재날씨XML_직원업로드용_초단기예보(HostConn, 지역)
-            cxt(HostConn, 지역)
+            F오늘예보_직원업로드용(HostConn, 지역)
             For n As Integer = 0 To m지역목록.Count - 1
                 c지역 = m지역목록.Item(n)(0)
-                cxv(HostConn, c지역)
+                F월간날씨_직원업로드용(HostConn, c지역)
             Next
-            cya(HostConn)
+            F현재예보_직원업로드용(HostConn)
             F환율정보_직원업로드용(HostConn)
             cxx(HostConn)
 

@@ -1,17 +1,17 @@
 ''' <summary>
 ''' Keeps carried-over stock per branch and item, as stock rows plus the quantity effect of the
-''' year's transactions, and turns it into fixed-width text for the sheet's branch columns. abgw
+''' year's transactions, and turns it into fixed-width text for the sheet's branch columns. F지점목록준비
 ''' reads the branch slots from configuration and builds one header caption per branch. It then
-''' calls abgx to load custstock rows into abgc (and into abgd for box type 2), and
-''' abgz/abgy/abha/abhb to add transaction quantities onto those rows. F지점재고값 and the related value
+''' calls new이월재고호출 to load custstock rows into abgc (and into abgd for box type 2), and
+''' new재고전표처리/지점전표읽기/F지점재고가감/F수불수량분배 to add transaction quantities onto those rows. F지점재고값 and the related value
 ''' functions then read abgc or abgd through the CUST_ITEMCODE-sorted view, always in abgr order.
-''' Call the Fis… checks before abgw, and call the header and value functions only after abgw or
+''' Call the Fis… checks before F지점목록준비, and call the header and value functions only after F지점목록준비 or
 ''' F지점현재고산출 has filled the tables.
 ''' </summary>
 Public Class C매장재고
     ''' <summary>
     ''' The first two characters of ddate조건 pick the yearly table suffix, and the whole value
-    ''' becomes a TDATE cutoff in abgy. When pis월별재고산출 is set, TDATE is also loaded and quantities
+    ''' becomes a TDATE cutoff in 지점전표읽기. When pis월별재고산출 is set, TDATE is also loaded and quantities
     ''' are split into twelve CUST_WAMT01..CUST_WAMT12 columns.
     ''' </summary>
     Public ddate조건 As String = "", pis월별재고산출 As Boolean
@@ -20,7 +20,7 @@ Public Class C매장재고
 
     ''' <summary>
     ''' abgb holds the loaded transaction rows, abgc the box type 1 stock rows and abgd the box type
-    ''' 2 rows. abge and abgf are set by the Fis… checks, and abgf gates abgw.
+    ''' 2 rows. abge and abgf are set by the Fis… checks, and abgf gates F지점목록준비.
     ''' </summary>
     Private abgb As New DataTable, abgc As DataTable, abgd As DataTable, abge As Boolean, abgf As Boolean
     ''' <summary>
@@ -64,14 +64,14 @@ Public Class C매장재고
         If abgr.Count = 0 Then Exit Sub
         abgu = Join(abgr.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
 
-        Me.abgx(pConn, False, 1) : Me.abgz(pConn)
-        If is박스재고 Then Me.abgx(pConn, False, 2) : Me.abgz(pConn, 2)
+        Me.new이월재고호출(pConn, False, 1) : Me.new재고전표처리(pConn)
+        If is박스재고 Then Me.new이월재고호출(pConn, False, 2) : Me.new재고전표처리(pConn, 2)
 
         For i As Integer = 0 To abgr.Count - 1
-            Dim v As Decimal = abhc(abgc, itemcode, CInt(abgr(i)))
+            Dim v As Decimal = F지점WAMT값(abgc, itemcode, CInt(abgr(i)))
             cReturn(1) += v
             If i = 0 Then cReturn(2) = v
-            If is박스재고 Then cReturn(3) += abhc(abgd, itemcode, CInt(abgr(i)))
+            If is박스재고 Then cReturn(3) += F지점WAMT값(abgd, itemcode, CInt(abgr(i)))
         Next
     End Sub
 
@@ -101,12 +101,12 @@ Public Class C매장재고
         End If
 
         Dim c As Integer = IIf(is박스재고, 2, 1)
-        Me.abgx(abga.Conn, False, c) : Me.abgz(abga.Conn, c)
+        Me.new이월재고호출(abga.Conn, False, c) : Me.new재고전표처리(abga.Conn, c)
         If Not pDT품목.Columns.Contains("매장재고") Or Not pDT품목.Columns.Contains(c코드) Then Exit Sub
         For Each r As DataRow In pDT품목.Rows
             Dim v As Decimal = 0
             For i As Integer = 0 To abgr.Count - 1
-                v += abhc(IIf(c = 1, abgc, abgd), CInt(Util.NullToNum(r(c코드))), CInt(abgr(i)))
+                v += F지점WAMT값(IIf(c = 1, abgc, abgd), CInt(Util.NullToNum(r(c코드))), CInt(abgr(i)))
             Next
             r("매장재고") = v
         Next
@@ -128,13 +128,13 @@ Public Class C매장재고
         Fis지점재고항목()
         Fis지점박스재고항목()
         Fis지점박스환산항목()
-        abgw()
+        F지점목록준비()
     End Sub
 
     ''' <summary>
-    ''' WAMT of one item and branch in a table filled by abgx/abgz, 0 when there is no row.
+    ''' WAMT of one item and branch in a table filled by new이월재고호출/new재고전표처리, 0 when there is no row.
     ''' </summary>
-    Private Function abhc(ByVal dt As DataTable, ByVal itemcode As Integer, ByVal cust As Integer) As Decimal
+    Private Function F지점WAMT값(ByVal dt As DataTable, ByVal itemcode As Integer, ByVal cust As Integer) As Decimal
         If dt Is Nothing Then Return 0
         Dim idx As Integer = dt.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, cust))
         If idx = -1 Then Return 0
@@ -164,7 +164,7 @@ Public Class C매장재고
     ''' Runs only when the branch column exists (abgf) and there are item rows. abgo/abgp/abgq are
     ''' rebuilt only when at least one branch is found.
     ''' </summary>
-    Private Sub abgw()
+    Private Sub F지점목록준비()
         If Not abgf Or CInt(abgh.Rows.Count) = 0 Then Exit Sub
         Dim i As Integer, ido As Integer, icnt As Integer
         Dim scfgread As String, ic As Integer
@@ -242,12 +242,12 @@ Public Class C매장재고
                     End With
                 End If
             Next i
-            ' The order matters: abgx replaces abgc with stock rows and its search key, and only
-            ' then does abgz add transactions onto it. The box type 2 pass repeats this into abgd
+            ' The order matters: new이월재고호출 replaces abgc with stock rows and its search key, and only
+            ' then does new재고전표처리 add transactions onto it. The box type 2 pass repeats this into abgd
             ' only when the box column exists.
-            Me.abgx(oConn, False, 1)
-            Me.abgz(oConn)
-            If abge Then Me.abgx(oConn, False, 2) : Me.abgz(oConn, 2)
+            Me.new이월재고호출(oConn, False, 1)
+            Me.new재고전표처리(oConn)
+            If abge Then Me.new이월재고호출(oConn, False, 2) : Me.new재고전표처리(oConn, 2)
             Finally
                 oConn.Close()
             End Try
@@ -257,7 +257,7 @@ Public Class C매장재고
     End Sub
 
     ''' <summary>
-    ''' The result also sets abgf, which abgw needs to be true before it does any work.
+    ''' The result also sets abgf, which F지점목록준비 needs to be true before it does any work.
     ''' </summary>
     Public Function Fis지점재고항목() As Boolean
         Dim icol As Integer
@@ -293,7 +293,7 @@ Public Class C매장재고
 
 
     ''' <summary>
-    ''' The caption is replaced only when abgw built one. The word-wrapping cell type lets the
+    ''' The caption is replaced only when F지점목록준비 built one. The word-wrapping cell type lets the
     ''' stacked per-branch pieces show as one block.
     ''' </summary>
     Public Sub F지점재고헤더변경()
@@ -479,7 +479,7 @@ zzSkip:
         ' Adding the search columns to a table that already has them raises a duplicate-column
         ' error, so each table can pass through here only once.
         ADD지점검색컬럼(abgc)
-        Me.abgz(conn)
+        Me.new재고전표처리(conn)
     End Function
 
     ''' <summary>
@@ -502,9 +502,9 @@ zzSkip:
     ''' <summary>
     ''' a is the open connection, b excludes ITEMGROUP '31', and c picks BOXGB and the target table
     ''' (1 for abgc, anything else for abgd). If the year named by ddate조건 has no taxcode table, the
-    ''' current clock year is used and ddate조건 is cleared, so abgy also runs without a cutoff.
+    ''' current clock year is used and ddate조건 is cleared, so 지점전표읽기 also runs without a cutoff.
     ''' </summary>
-    Private Sub abgx(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Boolean = False, Optional ByVal c As Integer = 1)
+    Private Sub new이월재고호출(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Boolean = False, Optional ByVal c As Integer = 1)
         Dim oda As System.Data.OleDb.OleDbDataAdapter, sql As String, stry As String, xm As String
         If ddate조건 <> "" Then
             stry = Util.drLEFT(ddate조건, 2)
@@ -545,9 +545,9 @@ zzSkip:
     End Sub
 
     ''' <summary>
-    ''' An empty customer list yields an empty transaction table, so abgz adds nothing.
+    ''' An empty customer list yields an empty transaction table, so new재고전표처리 adds nothing.
     ''' </summary>
-    Private Sub abgy(ByVal a As System.Data.OleDb.OleDbConnection)
+    Private Sub 지점전표읽기(ByVal a As System.Data.OleDb.OleDbConnection)
         If abgu = "" Then
             abgb = New DataTable : Exit Sub
         End If
@@ -565,7 +565,7 @@ zzSkip:
 
         str = "SELECT EMPNO,CUST,ITEMCODE,NIWAMT,WAMT,CUST2,ITEMGROUP"
         ' The monthly columns are added to abgc and abgd where missing, and zeroed before any transaction is merged,
-        ' because abha adds into them.
+        ' because F지점재고가감 adds into them.
         If Me.pis월별재고산출 Then
             Dim i As Integer, icount As Integer
             For i = 1 To 12
@@ -613,11 +613,11 @@ zzSkip:
     ''' The first pass merges NIWAMT and pass 2 merges WAMT. In monthly mode the month is characters
     ''' 3-4 of TDATE.
     ''' </summary>
-    Private Sub abgz(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Integer = 1)
+    Private Sub new재고전표처리(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Integer = 1)
         Dim icust, ifieldname As Integer, idec, idec2 As Decimal
         Dim i, itemcode, iempno As Integer
         Dim MM As String = ""
-        abgy(a)
+        지점전표읽기(a)
         For i = 0 To CInt(abgb.Rows.Count - 1)
             With abgb.Rows.Item(i)
                 If pis월별재고산출 Then
@@ -630,9 +630,9 @@ zzSkip:
                 idec2 = .Item("WAMT")
                 ifieldname = .Item("CUST2")
                 If b = 1 Then
-                    Me.abha(itemcode, iempno, idec, icust, ifieldname, MM, b)
+                    Me.F지점재고가감(itemcode, iempno, idec, icust, ifieldname, MM, b)
                 Else
-                    Me.abha(itemcode, iempno, idec2, icust, ifieldname, MM, b)
+                    Me.F지점재고가감(itemcode, iempno, idec2, icust, ifieldname, MM, b)
                 End If
             End With
         Next i
@@ -641,9 +641,9 @@ zzSkip:
     ''' <summary>
     ''' a is the item, b the transaction code, c the quantity, d the CUST branch, e the CUST2
     ''' branch, f the month and g the table (1 for abgc). Item 0 is ignored, and only the d and e
-    ''' parts from abhb are posted, each only to a positive branch code.
+    ''' parts from F수불수량분배 are posted, each only to a positive branch code.
     ''' </summary>
-    Private Sub abha(ByVal a As Integer, ByVal b As Integer, ByVal c As Decimal, ByVal d As Integer, ByVal e As Integer, ByVal f As String, Optional ByVal g As Integer = 1)
+    Private Sub F지점재고가감(ByVal a As Integer, ByVal b As Integer, ByVal c As Decimal, ByVal d As Integer, ByVal e As Integer, ByVal f As String, Optional ByVal g As Integer = 1)
         Dim mtr As DataTable
         If g = 1 Then
             mtr = abgc
@@ -652,7 +652,7 @@ zzSkip:
         End If
         If a = 0 Then Exit Sub
         Dim n4 As Decimal = 0, dar As Decimal = 0, ida As Decimal = 0
-        Call abhb(b, c, n4, dar, ida)
+        Call F수불수량분배(b, c, n4, dar, ida)
 
         Dim dr As DataRow, idx As Integer
 
@@ -717,7 +717,7 @@ zzSkip:
     ''' CUST2 branch. Codes not listed leave all three at zero, as do codes 1 and 3 with a negative
     ''' quantity when svBANIB is 1. Example: code 17 with b=4 gives c=-4 and d=4.
     ''' </summary>
-    Private Sub abhb(ByVal a As Integer, ByVal b As Decimal, ByRef c As Decimal, ByRef d As Decimal, ByRef e As Decimal)
+    Private Sub F수불수량분배(ByVal a As Integer, ByVal b As Decimal, ByRef c As Decimal, ByRef d As Decimal, ByRef e As Decimal)
         If a = 1 Or a = 3 Then
             If b < 0 And svBANIB = 1 Then Exit Sub
             c = -b
