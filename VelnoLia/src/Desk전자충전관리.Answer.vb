@@ -14,7 +14,7 @@ Partial Public Class Desk전자충전관리
     ''' </summary>
     Dim ink As TimeSpan
     ''' <summary>
-    ''' Previous poll snapshot of idx and emailAddr; irh compares it row by row with ioh, the latest
+    ''' Previous poll snapshot of idx and emailAddr; F변경확인조회 compares it row by row with ioh, the latest
     ''' poll, and then replaces it with a copy of ioh.
     ''' </summary>
     Dim iog As DataTable
@@ -27,7 +27,7 @@ Partial Public Class Desk전자충전관리
     ''' according to ioy, reloads the list and re-arms auto refresh. The database write and the
     ''' sending are separate steps, so a send happens after the row is stored.
     ''' </summary>
-    Private Sub ird()
+    Private Sub F답변저장전송()
         If Not config.bDEBUG Then
             If Not F접근권한(4008) Then Return
         End If
@@ -119,8 +119,8 @@ Partial Public Class Desk전자충전관리
                 End If
             End If
         End If
-        iqi(-1)
-        ' Auto refresh resumes only when its checkbox is visible, that is, when iri last ran with
+        F목록새로고침(-1)
+        ' Auto refresh resumes only when its checkbox is visible, that is, when F편집모드 last ran with
         ' False.
         ck자동갱신.Checked = ck자동갱신.Visible
         Me.Cursor = Cursors.Arrow
@@ -128,16 +128,16 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Esc closes the form and marks the key as handled, so no other control receives it.
     ''' </summary>
-    Private Sub ire(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Desk전자충전관리_KeyDown(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim key As System.Windows.Forms.Keys = b.KeyCode
         If key = Keys.Escape Then
             b.Handled = True
             Me.Close()
         End If
     End Sub
-    Private Sub irf(ByVal a As Object, ByVal b As System.EventArgs) Handles bt새로고침.Click
+    Private Sub bt새로고침_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt새로고침.Click
         ioa = True
-        iqi(-1)
+        F목록새로고침(-1)
         ' Parsed as Checked = (menu.Checked = False) And Visible: auto refresh restarts unless the
         ' "refresh then manual" menu item is ticked. The active row is then scrolled to the
         ' vertical center.
@@ -150,7 +150,7 @@ Partial Public Class Desk전자충전관리
     ''' One-second tick driving the 30-second poll. It skips a poll under power-saving mode, and it
     ''' consumes a one-shot skip flag by clearing it.
     ''' </summary>
-    Private Sub irg(ByVal a As Object, ByVal b As System.EventArgs) Handles tm1000ms컨트롤.Tick
+    Private Sub tm1000ms컨트롤_Tick(ByVal a As Object, ByVal b As System.EventArgs) Handles tm1000ms컨트롤.Tick
         If Not config.bDEBUG Then
             If F접근권한(4012) = False Then Return
         End If
@@ -161,7 +161,7 @@ Partial Public Class Desk전자충전관리
             If config.x서비스타이머_한번쉬기 Then config.x서비스타이머_한번쉬기 = False : Return
             ' Polls only while auto refresh is visible and checked and the save button is hidden,
             ' so the list is never reloaded under an answer being edited.
-            If ck자동갱신.Visible = True AndAlso ck자동갱신.Checked = True And bt저장보내기.Visible = False Then irh()
+            If ck자동갱신.Visible = True AndAlso ck자동갱신.Checked = True And bt저장보내기.Visible = False Then F변경확인조회()
             inh = VB.Now
         End If
         ' While polling is off, inh follows the clock, so the countdown stays at 30 instead of
@@ -174,10 +174,10 @@ Partial Public Class Desk전자충전관리
     End Sub
     ''' <summary>
     ''' Cheap poll that reads only idx and emailAddr of open inquiries, and calls the full reload
-    ''' iqi(-1) only when the set or order changed. A database error leaves iog unchanged and skips
+    ''' F목록새로고침(-1) only when the set or order changed. A database error leaves iog unchanged and skips
     ''' the reload.
     ''' </summary>
-    Private Sub irh()
+    Private Sub F변경확인조회()
         If Not config.bDEBUG Then
             If F접근권한(4016) = False Then Return
         End If
@@ -201,14 +201,14 @@ Partial Public Class Desk전자충전관리
             End If
         End If
         iog = ioh.Copy
-        If xreturn Then iqi(-1)
+        If xreturn Then F목록새로고침(-1)
     End Sub
     ''' <summary>
     ''' True enters editing: the phrase list is enabled and the refresh controls are hidden, which
-    ''' also stops polling in irg. False makes the text boxes read-only and paints the answer box in
+    ''' also stops polling in tm1000ms컨트롤_Tick. False makes the text boxes read-only and paints the answer box in
     ''' the configured skin color.
     ''' </summary>
-    Private Sub iri(ByVal a As Boolean)
+    Private Sub F편집모드(ByVal a As Boolean)
         If Not config.bDEBUG Then
             If F접근권한(4020) = False Then Return
         End If
@@ -230,7 +230,7 @@ Partial Public Class Desk전자충전관리
         End If
         tb답변자.BackColor = tb답변.BackColor
     End Sub
-    Private Sub irj(ByVal a As Object, ByVal b As System.EventArgs) Handles cb자주사용.SelectedIndexChanged
+    Private Sub cb자주사용_SelectedIndexChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles cb자주사용.SelectedIndexChanged
         If inx Then
             If cb자주사용.SelectedIndex >= 0 Then
                 ' Appends the chosen phrase on a new line and puts the caret at Length - 1.
@@ -239,9 +239,9 @@ Partial Public Class Desk전자충전관리
             End If
         End If
     End Sub
-    Private Sub irk(ByVal a As Object, ByVal b As System.EventArgs) Handles dt1.ValueChanged
+    Private Sub dt1_ValueChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles dt1.ValueChanged
         If inx Then
-            iqi(-1)
+            F목록새로고침(-1)
         End If
     End Sub
     ''' <summary>
@@ -249,7 +249,7 @@ Partial Public Class Desk전자충전관리
     ''' the answer box is editable, the item's 구분 text is appended in brackets; the dialog is
     ''' disposed in every case.
     ''' </summary>
-    Private Sub irl(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm단문FAQ.Click
+    Private Sub ctm단문FAQ_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm단문FAQ.Click
         If Not config.bDEBUG Then
             If Not F접근권한(4024) Then Return
         End If
@@ -276,7 +276,7 @@ Partial Public Class Desk전자충전관리
     ''' Copies the active row's 사번, cleaned 업체, 상호 and 현대번호 into config.xMAC복사 slots 0 to 3 and sets
     ''' iom from 고유번호. ㈜ is removed and (농) becomes a double quote.
     ''' </summary>
-    Private Sub irn(ByVal a As Object, ByVal b As System.EventArgs)
+    Private Sub F업체정보복사(ByVal a As Object, ByVal b As System.EventArgs)
         If Not config.bDEBUG Then
             If Not F접근권한(4028) Then Return
         End If
@@ -300,7 +300,7 @@ Partial Public Class Desk전자충전관리
     ''' opens XBROW modally in "검" mode with that text. "]) " is removed before "]" so that the
     ''' trailing space also goes.
     ''' </summary>
-    Private Sub iro(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm상호검색.Click
+    Private Sub ctm상호검색_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm상호검색.Click
         If Not config.bDEBUG Then
             If F접근권한(4032) = False Then Return
         End If
@@ -330,13 +330,13 @@ Partial Public Class Desk전자충전관리
     ''' Deletes the active EMailQuestion row after confirmation and reloads. Column 0 of that row
     ''' must be selected first.
     ''' </summary>
-    Private Sub irp(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm삭제.Click
+    Private Sub ctm삭제_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm삭제.Click
         If Not config.bDEBUG Then
             If F접근권한(4036) = False Then Return
         End If
         Dim xrw As Integer = fpS.ActiveRowIndex
         If fpS.IsSelected(xrw, 0) = False Then SIGN("문자답변을 블럭 선택 후 실행해주세요.", 2, "문자답변 자료 삭제", True, False, True) : Return
-        iqy()
+        F선택행읽기()
         ' Users other than "a" face limits unless the subject starts with one of the listed
         ' prefixes; iop is overwritten here with the row's 작성일 text.
         If config.xJIGWON <> "a" And drLEFT(iow, 7) <> "goodbye" And drLEFT(iow, 6) <> "se_out" And drLEFT(iow, 6) <> "re_out" And drLEFT(iow, 6) <> "re_ins" Then
@@ -357,16 +357,16 @@ Partial Public Class Desk전자충전관리
         Dim xidx As Integer = CInt(fpS.Cells(xrw, ipz.pos("고유번호", True, True)).Value)
         Dim xcc As String = "delete from EMailQuestion where idx=" & CStr(xidx)
         Dim xreturn As Boolean = NoneQryHome(xcc, "")
-        iqi(-1)
+        F목록새로고침(-1)
     End Sub
 #End Region
 
 #Region " 모드 "
     ''' <summary>
-    ''' Enter in the search box runs isy with the same sender and arguments.
+    ''' Enter in the search box runs F검색실행 with the same sender and arguments.
     ''' </summary>
-    Private Sub irq(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        If b.KeyCode = Keys.Enter Then isy(a, b)
+    Private Sub tb검색_KeyUp(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
+        If b.KeyCode = Keys.Enter Then F검색실행(a, b)
     End Sub
     ''' <summary>
     ''' Hovering over the question, the answer or the grid restarts the 30-second countdown, so the

@@ -40,13 +40,13 @@ Partial Public Class Desk전자충전관리
 #Region  "메일관련"
 #End Region
 
-    Private Sub iqy()
+    Private Sub F선택행읽기()
 
 #Region " 실 행 "
         '-----------------------------------------
 
         '신규모드 취소
-        Call iqx()
+        Call F화면초기화()
 
         gb입력.Enabled = True
 
@@ -107,7 +107,7 @@ Partial Public Class Desk전자충전관리
 
                 'To,From,횟수,고객이메일들(엮어서)
                 ipd = util.NullToStr(.Item("ms"))
-                ' ipm.Decoding fills ipm from the combined ms text. irb later reads ipm.충전수 from
+                ' ipm.Decoding fills ipm from the combined ms text. F충전결과답변 later reads ipm.충전수 from
                 ' this decoded state, so the reply template depends on this call running first.
                 ipm.Decoding(ipd)
 
@@ -160,8 +160,8 @@ Partial Public Class Desk전자충전관리
                 tb질문업체정보.Text = .Item("qm") & "(" & .Item("qm")
                 tb답변.Text = .Item("qm")
 
-                ' Runs iqk for the same row with False, after every field above has been filled.
-                Call iqk(IntSelection, False)
+                ' Runs F행채우기 for the same row with False, after every field above has been filled.
+                Call F행채우기(IntSelection, False)
 
             End With
         End If
@@ -209,13 +209,13 @@ Partial Public Class Desk전자충전관리
         ' The host connection opened above is closed here, after both lookups.
         conn.Close()
 
-        ' ist receives the grid's current active cell, not the saved IntSelection.
-        Call ist(fpS.ActiveRowIndex, fpS.ActiveColumnIndex)
+        ' F입금충전요약 receives the grid's current active cell, not the saved IntSelection.
+        Call F입금충전요약(fpS.ActiveRowIndex, fpS.ActiveColumnIndex)
 
         Cursor = Cursors.Arrow
 
     End Sub
-    Private Sub iqz(ByVal a As Object, ByVal b As System.EventArgs) Handles bt추가답하기.Click
+    Private Sub bt추가답하기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt추가답하기.Click
 
 #Region " 실 행 "
         tb질문.Text = ""
@@ -257,15 +257,15 @@ Partial Public Class Desk전자충전관리
 
         tb답변.Focus()
 
-        ' iqz enables add mode and disables edit mode before calling iqo(False). ira clears both
+        ' bt추가답하기_Click enables add mode and disables edit mode before calling F답변버튼표시(False). bt수정답하기_Click clears both
         ' flags instead.
         ine = True
         ing = False
 
-        Call iqo(False)
+        Call F답변버튼표시(False)
 #End Region
     End Sub
-    Private Sub ira(ByVal a As Object, ByVal b As System.EventArgs) Handles bt수정답하기.Click
+    Private Sub bt수정답하기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt수정답하기.Click
 
 #Region " 실 행 "
         Dim IntSelection As Integer = fpS.ActiveRowIndex
@@ -274,9 +274,9 @@ Partial Public Class Desk전자충전관리
             Exit Sub
         End If
 
-        ' iqy loads the row's record and fills the form first. The same qidx record is then read
+        ' F선택행읽기 loads the row's record and fills the form first. The same qidx record is then read
         ' again below to check its state before claiming it.
-        Call iqy()
+        Call F선택행읽기()
 
 
         '-------------------------------------------
@@ -362,19 +362,19 @@ Partial Public Class Desk전자충전관리
         ine = False
         ing = False
 
-        Call iqo(False)
+        Call F답변버튼표시(False)
 
         tb답변.Focus()
 
 
         '----------------------------------------------
-        Call irb(False)
+        Call F충전결과답변(False)
 
 
 #End Region
     End Sub
 
-    Private Sub irb(ByVal a As Boolean)
+    Private Sub F충전결과답변(ByVal a As Boolean)
 
 #Region " 실 행 "
         '발주갯수: 발주갯수 있으면 알려주자
@@ -389,11 +389,11 @@ Partial Public Class Desk전자충전관리
         End If
 
         '입력창에 내용 전송(폼)
-        If a Then irc(New System.Object, New System.EventArgs)
+        If a Then bt저장보내기_Click(New System.Object, New System.EventArgs)
 #End Region
     End Sub
 
-    Private Sub irc(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장보내기.Click
+    Private Sub bt저장보내기_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장보내기.Click
 
 #Region " 실 행 "
         ' Blank and whitespace-only entries are both rejected, and focus moves to the field that
@@ -422,9 +422,9 @@ Partial Public Class Desk전자충전관리
             ioy = "일반답변"
         End If
 
-        ' ird runs only after both fields are validated and ipa, iox and ioy have been updated
+        ' F답변저장전송 runs only after both fields are validated and ipa, iox and ioy have been updated
         ' from the form.
-        Call ird()
+        Call F답변저장전송()
 #End Region
     End Sub
 

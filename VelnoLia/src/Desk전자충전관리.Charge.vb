@@ -3,8 +3,8 @@ Partial Public Class Desk전자충전관리
 
     ''' <summary>
     ''' Handles the charge button. It first checks that a line is selected and that the chosen
-    ''' business matches iow's second field. It then clears four message strings and runs isu, itb,
-    ''' itc and itd in turn, and lb안내 reports the first check that fails. isr sets the charge,
+    ''' business matches iow's second field. It then clears four message strings and runs isu, F입금처리,
+    ''' itc and F입금계산서발행 in turn, and lb안내 reports the first check that fails. F충전버튼상태 sets the charge,
     ''' sales-slip and invoice buttons from ipm's counts. iss pulls one text segment out of iow.
     ''' </summary>
     Dim iow$
@@ -13,7 +13,7 @@ Partial Public Class Desk전자충전관리
     Dim ipv$
     Dim ipw$
 
-    Private Sub isq(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt충전.Click
+    Private Sub bt충전_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt충전.Click
         If fpS.RowCount = 0 Then Exit Sub
         Dim row% = fpS.ActiveRowIndex
         If fpS.IsSelected(row, 0) = False Then
@@ -38,19 +38,19 @@ Partial Public Class Desk전자충전관리
         ' The checks short-circuit: the first one that returns False picks the message, and the
         ' checks after it never run.
         If isu() = False Then
-            irb(True) : lb안내.Text = ipt & "난 아직 電算에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
-        ElseIf itb() = False Then
-            irb(True) : lb안내.Text = ipt & "난 아직 카드프린터에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
+            F충전결과답변(True) : lb안내.Text = ipt & "난 아직 電算에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
+        ElseIf F입금처리() = False Then
+            F충전결과답변(True) : lb안내.Text = ipt & "난 아직 카드프린터에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
         ElseIf itc() = False Then
-            irb(True) : lb안내.Text = ipt & "난 아직 서버에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
-        ElseIf itd() = False Then
-            irb(True) : lb안내.Text = ipt & "난 아직 서버에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
+            F충전결과답변(True) : lb안내.Text = ipt & "난 아직 서버에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
+        ElseIf F입금계산서발행() = False Then
+            F충전결과답변(True) : lb안내.Text = ipt & "난 아직 서버에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
         Else
-            irb(True) : lb안내.Text = ipt & "주인님, 서버가 아직 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
+            F충전결과답변(True) : lb안내.Text = ipt & "주인님, 서버가 아직 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
         End If
     End Sub
-    Private Sub isr()
-        ' isr does nothing unless the charge button is enabled and its text starts with "充电" or "충전".
+    Private Sub F충전버튼상태()
+        ' F충전버튼상태 does nothing unless the charge button is enabled and its text starts with "充电" or "충전".
         If bt충전.Enabled = False Then Exit Sub
         If util.drLEFT(bt충전.Text, 2) <> "充电" AndAlso util.drLEFT(bt충전.Text, 2) <> "충전" Then Exit Sub
 

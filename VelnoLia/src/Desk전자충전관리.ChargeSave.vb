@@ -103,7 +103,7 @@ Partial Public Class Desk전자충전관리
         End If
         conn.Close()
         '주거래처의 잔액을 계산해준다.
-        isr()
+        F충전버튼상태()
         ' The label is blue with the amount only when 충전수 is positive. Zero or less shows the red
         ' prepaid text, yet the method still returns True because both updates already ran.
         If ipm.충전수 > 0 Then
@@ -120,7 +120,7 @@ Partial Public Class Desk전자충전관리
     End Function
     ''' <summary>
     ''' Decodes row 0's 다구성 into a fresh COrderMsn rather than ipm, changes the one field named by
-    ''' 항목, encodes it and saves it. When iregister is True, iqy reruns after the save.
+    ''' 항목, encodes it and saves it. When iregister is True, F선택행읽기 reruns after the save.
     ''' </summary>
     Private Sub hidenChange(ByVal 항목 As String, ByVal 값 As String, Optional ByVal iregister As Boolean = True)
         Dim do2 As OleDbDataAdapter
@@ -184,7 +184,7 @@ Partial Public Class Desk전자충전관리
             dt2.Rows(0).Item("다구성") = ipd
             do2.Update(dt2)
             If iregister Then
-                iqy()
+                F선택행읽기()
             End If
 
         Catch ex As Exception
@@ -202,11 +202,11 @@ Partial Public Class Desk전자충전관리
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ioa = True
-        iqy()
+        F선택행읽기()
     End Sub
 
     Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
-        iqi(-4)
+        F목록새로고침(-4)
     End Sub
 
     Private Sub ctm팩스상호등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm팩스상호등록.Click
@@ -242,7 +242,7 @@ Partial Public Class Desk전자충전관리
             ' The hidden smsState cell supplies the 번호 key of the iMSN row to update.
             ibu = fpS.Cells(ifp, ipz.pos("smsState", True, True)).Value
             '마지막 칸에 직접 hiden change
-            iqy()
+            F선택행읽기()
             ipm.고객코드 = drVAL(arg(0), True)
             ipd = ipm.Encoding
             ' Single quotes are doubled so each value stays inside its SQL literal; ibu is
@@ -254,7 +254,7 @@ Partial Public Class Desk전자충전관리
                 "' where 번호 = " & ibu    '주거래처 변경
             a = UtilWebService.NoneQryHome(retbox, "")
             ' The grid is queried again whatever NoneQryHome returned.
-            iqy()
+            F선택행읽기()
 
 
         End If
@@ -282,14 +282,14 @@ Partial Public Class Desk전자충전관리
         If MsgBox("지정해제", MsgBoxStyle.YesNo, tcode) = MsgBoxResult.No Then Exit Sub
 
 
-        iqy()
+        F선택행읽기()
         ipm.고객코드 = 0
         vcode = ipm.Encoding
         retbox = "update iMSN set 다구성 = '" + Replace(vcode, "'", "''") +
             "' where 번호 = " & ibu    '주거래처 변경
         Dim a As Boolean
         a = UtilWebService.NoneQryHome(retbox, "")
-        iqy()
+        F선택행읽기()
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Partial Public Class Desk전자충전관리
     ''' nothing is selected, when a refund prompt or continue prompt is declined, or when a required
     ''' setting is missing.
     ''' </summary>
-    Private Function itb() As Boolean
+    Private Function F입금처리() As Boolean
         If fpS.RowCount = 0 Then Return False
         Dim R As Int32 = fpS.ActiveRowIndex
 
@@ -37,7 +37,7 @@ Partial Public Class Desk전자충전관리
         '.동일성 검사
         Dim Sql As String
         ' A nonzero dNo means an earlier call assigned a number. If that date and number already
-        ' exist in the ledger, itb returns True without booking a second time.
+        ' exist in the ledger, F입금처리 returns True without booking a second time.
         If ipm.dNo > 0 Then
             Sql = "SELECT 입금번호,금액,비고원장,손익원장 FROM 원장" & util.drLEFT(주문일자, 2) & " WHERE 출도='" & 주문일자 & "' AND 입금번호=" & ipm.dNo
             Dim ad As New Data.OleDb.OleDbDataAdapter(Sql, cn)
@@ -214,8 +214,8 @@ Partial Public Class Desk전자충전관리
         End If
         cn.Close()
 
-        isv("입금번호", 입금번호, False)
-        isv("거래처코드", O회사거래처코드, True)
+        F최근번호저장("입금번호", 입금번호, False)
+        F최근번호저장("거래처코드", O회사거래처코드, True)
 
         ' Reports the outcome as the four-digit year of the order date, a hyphen and the new
         ' deposit number.

@@ -42,7 +42,7 @@ Partial Public Class Desk전자충전관리
         Dim ecmb As OleDb.OleDbCommandBuilder
         Dim edt As DataTable
         Dim ecnt As OleDb.OleDbConnection
-        Dim ist As String
+        Dim F입금충전요약 As String
         Dim inm As COrderMsn
         Dim ir As Integer
         ir = fpS.ActiveRowIndex
@@ -68,9 +68,9 @@ Partial Public Class Desk전자충전관리
         ecnt = New OleDb.OleDbConnection(config.HostConnStr)
         ' The command builder generates the UPDATE from this SELECT, so the selected table needs a
         ' key column for Update to succeed.
-        ist = "SELECT * FROM TB예약수신 WHERE 순번= " & iom
+        F입금충전요약 = "SELECT * FROM TB예약수신 WHERE 순번= " & iom
 
-        espr = New OleDb.OleDbDataAdapter(ist, ecnt)
+        espr = New OleDb.OleDbDataAdapter(F입금충전요약, ecnt)
         ecmb = New OleDb.OleDbCommandBuilder(espr)
         edt = New DataTable
         Try
@@ -96,7 +96,7 @@ Partial Public Class Desk전자충전관리
             espr.Update(edt)
             ' Runs only after a successful Update, because any exception jumps straight to the
             ' Catch.
-            iqy()
+            F선택행읽기()
         Catch ex As Exception
 
         End Try
@@ -168,7 +168,7 @@ Partial Public Class Desk전자충전관리
             edt.Rows(0)("수신문자") = is수신
             espr.Update(edt)
 
-            iqy()
+            F선택행읽기()
         Catch ex As Exception
             ' Reports any failure, including a missing row, together with the SQL text. Update is
             ' the final step, so the row is not written on failure.
@@ -225,7 +225,7 @@ Partial Public Class Desk전자충전관리
     End Sub
 
     ''' <summary>
-    ''' Shared by two menu items. It flips the clicked item's check mark, then reruns irf with the
+    ''' Shared by two menu items. It flips the clicked item's check mark, then reruns bt새로고침_Click with the
     ''' same arguments.
     ''' </summary>
     Private Sub ctm제외보기_Click(sender As Object, e As EventArgs) Handles ctm제외보기.Click, ctm충전완료제외.Click
@@ -234,7 +234,7 @@ Partial Public Class Desk전자충전관리
         ' The assignment assumes the sender is a MenuItem.
         mi2 = sender
         mi2.Checked = Not mi2.Checked
-        irf(sender, e)
+        bt새로고침_Click(sender, e)
     End Sub
 
     Private Sub bt검색지우기_Click(sender As Object, e As EventArgs) Handles bt검색지우기.Click

@@ -15,7 +15,7 @@ Partial Public Class Desk전자충전관리
     ''' one-line summary and writes it to AP.LASTSSAA for the pfPaCID record. If no message exists,
     ''' nothing is written; the Finally block closes the connection whether or not a step throws.
     ''' </summary>
-    Private Sub iql(row As Integer)
+    Private Sub F최근메시지요약(row As Integer)
         If 1 = 1 Then
 
 
@@ -45,8 +45,8 @@ Partial Public Class Desk전자충전관리
 
                     ' Fields are joined with two spaces. A blank AASSS is shown as "문의". The three
                     ' util.TRG calls share AASFILE and config.xxPICGUM and differ only in label,
-                    ' and the attachment text from iqm goes last.
-                    Dim sql1 As String = "" & cr(Convert.ToInt32(util.NullToNum(dr("AASRECU")))) & " " & " " & dr("AASICID") & " " & " " & util.StrIF(ss = "", "문의", ss) & " " & " " & util.NullToStr(dr("AASTITLE")) & " " & " " & util.NullToStr(dr("AASSEND")) & " " & " " & util.NullToStr(dr("AASRECV")) & " " & " " & util.NullToStr(dr("AASMEMO")) & " " & " " & util.NullToStr(dr("AASMEMO2")) & " " & " " & cc(Convert.ToInt32(util.NullToNum(dr("AASFROM")))) & " " & " " & dr("AASMEMO3") & " " & " " & util.TRG(util.NullToNum(dr("AASFILE")), config.xxPICGUM, "사진") & " " & " " & util.TRG(util.NullToNum(dr("AASFILE")), config.xxPICGUM, "녹음") & " " & " " & util.TRG(util.NullToNum(dr("AASFILE")), config.xxPICGUM, "문서") & " " & " " & "[파일" & " " & iqm(cn, CStr(dr("AASID")))
+                    ' and the attachment text from F첨부목록읽기 goes last.
+                    Dim sql1 As String = "" & cr(Convert.ToInt32(util.NullToNum(dr("AASRECU")))) & " " & " " & dr("AASICID") & " " & " " & util.StrIF(ss = "", "문의", ss) & " " & " " & util.NullToStr(dr("AASTITLE")) & " " & " " & util.NullToStr(dr("AASSEND")) & " " & " " & util.NullToStr(dr("AASRECV")) & " " & " " & util.NullToStr(dr("AASMEMO")) & " " & " " & util.NullToStr(dr("AASMEMO2")) & " " & " " & cc(Convert.ToInt32(util.NullToNum(dr("AASFROM")))) & " " & " " & dr("AASMEMO3") & " " & " " & util.TRG(util.NullToNum(dr("AASFILE")), config.xxPICGUM, "사진") & " " & " " & util.TRG(util.NullToNum(dr("AASFILE")), config.xxPICGUM, "녹음") & " " & " " & util.TRG(util.NullToNum(dr("AASFILE")), config.xxPICGUM, "문서") & " " & " " & "[파일" & " " & F첨부목록읽기(cn, CStr(dr("AASID")))
 
                     ' Single quotes are doubled so the summary stays inside the SQL string
                     ' literal.
@@ -67,7 +67,7 @@ Partial Public Class Desk전자충전관리
     ''' part after "|" in each piece as a PIGGY INUM. Example: row 5, message "hi", PDFILE "x|12"
     ''' with PIGGY 12 present gives "5*hi*x|12※|12/PIGDAT/PISORG".
     ''' </summary>
-    Private Function iqm(cn As OleDbConnection, iid As String) As String
+    Private Function F첨부목록읽기(cn As OleDbConnection, iid As String) As String
         If 1 = 1 Then
 
 
@@ -133,8 +133,8 @@ Partial Public Class Desk전자충전관리
                     Dim xx As DialogResult = MsgBox("답 저장 후 문의 확인 수정을 하여야 합니다.진행하시겠습니까?", MsgBoxStyle.YesNo, "진행확인")
                     If xx <> DialogResult.Yes Then Exit Sub
 
-                    iqo(True)
-                    iqy()
+                    F답변버튼표시(True)
+                    F선택행읽기()
 
                     ck자동갱신.Checked = True
 
@@ -145,19 +145,19 @@ Partial Public Class Desk전자충전관리
                             Dim sql1 As String = "UPDATE HSP SET HSPCHYN= 'NF' WHERE INUM=" & iom
                             Dim ok As Boolean = UtilWebService.NoneQryHome(sql1, "")
 
-                            iqo(True)
-                            iqy()
+                            F답변버튼표시(True)
+                            F선택행읽기()
 
                             ck자동갱신.Checked = True
 
-                        ' No leaves the mode unchanged and runs irc with inv raised; Cancel only
+                        ' No leaves the mode unchanged and runs bt저장보내기_Click with inv raised; Cancel only
                         ' reapplies view mode.
                         Case DialogResult.No
                             inv = True
-                            irc(sender, e)
+                            bt저장보내기_Click(sender, e)
                             inv = False
                         Case Else
-                            iqo(True)
+                            F답변버튼표시(True)
                     End Select
                 End If
             Else
@@ -171,12 +171,12 @@ Partial Public Class Desk전자충전관리
     ''' False shows the save button and captions it "문의확인수정". fp is disabled while editing, so the
     ''' selected row cannot change mid-answer.
     ''' </summary>
-    Private Sub iqo(viewMode As Boolean)
+    Private Sub F답변버튼표시(viewMode As Boolean)
         bt추가답하기.Visible = viewMode
         bt수정답하기.Visible = viewMode
         ctm삭제.Visible = viewMode
 
-        iri(Not viewMode)
+        F편집모드(Not viewMode)
 
         bt저장보내기.Visible = Not viewMode
         If viewMode Then
@@ -242,10 +242,10 @@ Partial Public Class Desk전자충전관리
     End Sub
 
     ''' <summary>
-    ''' Every edit that ends in fp runs isk(True).
+    ''' Every edit that ends in fp runs F편집종료(True).
     ''' </summary>
     Private Sub fp_EditModeOff(sender As Object, e As System.EventArgs) Handles fp.EditModeOff
-        isk(True)
+        F편집종료(True)
     End Sub
 
     ''' <summary>

@@ -13,7 +13,7 @@ Partial Class Desk전자충전관리
     ''' <summary>
     ''' Handles a tick in one of five flag columns. It loads the order's row, decodes its
     ''' requirements, sets the matching flag, re-encodes and saves through the command builder, then
-    ''' calls iqy.
+    ''' calls F선택행읽기.
     ''' </summary>
     Private Sub fp_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles fp.ButtonClicked
         Dim 어댑터 As System.Data.OleDb.OleDbDataAdapter
@@ -75,7 +75,7 @@ Partial Class Desk전자충전관리
                     ipd = ipm.Encoding()
                     테이블.Rows(0).Item("구비사항") = ipd
                     어댑터.Update(테이블)
-                    iqy()
+                    F선택행읽기()
                 Catch ex As Exception
                     util.F에러리포트("구비사항저장오류 : " & 쿼리 & "<<>>" & ex.Message, "Desk전자충전관리", False)
                     Return
@@ -240,7 +240,7 @@ Partial Class Desk전자충전관리
     ''' Resets the form to its empty state. It clears the question and answer boxes, puts 답변처리중 in
     ''' the answer box, disables the input group, empties both sheets and starts a fresh ipm.
     ''' </summary>
-    Private Sub iqx()
+    Private Sub F화면초기화()
         config.OCommMsgBank.set초기화("")
         ipm = New COrderMsn
         ipe = "`"

@@ -32,7 +32,7 @@ Partial Public Class Desk전자충전관리
         rowPOS = b.Row
         colPOS = b.Column
         ' Selecting column 0 of the clicked row is what ctm입금검색_Click and F회사로보내기 test with
-        ' IsSelected(rowpos, 0). DoEvents lets the grid repaint before iqy or irn run.
+        ' IsSelected(rowpos, 0). DoEvents lets the grid repaint before F선택행읽기 or F업체정보복사 run.
         fpS.SetActiveCell(rowPOS, 0)
         fpS.AddSelection(rowPOS, 0, 1, 1)
         System.Windows.Forms.Application.DoEvents()
@@ -41,13 +41,13 @@ Partial Public Class Desk전자충전관리
         retStr전화번호 = fpS.Cells(rowPOS, ipz.pos("전화번호", True, True)).Text
 
         Select Case colPOS
-            ' Edit and reset columns turn auto-refresh off and call iqy. irn is called only when
+            ' Edit and reset columns turn auto-refresh off and call F선택행읽기. F업체정보복사 is called only when
             ' the row's 조회후 cell has non-blank text.
             Case ipz.pos("내용수정", True, True), ipz.pos("초기화", True, True)
                 ck자동갱신.Checked = False
-                Call iqy()
+                Call F선택행읽기()
                 If retStr조회후.Trim.Length > 0 Then
-                    Call irn(a, b)
+                    Call F업체정보복사(a, b)
                 End If
             ' Clicks on the balance, phone, voicemail and schedule columns take no action here and
             ' leave auto-refresh as it was.
@@ -55,14 +55,14 @@ Partial Public Class Desk전자충전관리
             ipz.pos("음성사서함", True, True), ipz.pos("일정과거리", True, True)
             Case Else
                 ck자동갱신.Checked = False
-                Call iqy()
+                Call F선택행읽기()
         End Select
 
         ' This check runs after the column branch whatever column was clicked: a row whose 문자 cell
-        ' is marked 전화번호없음 gets iql for that row, followed by another iqy.
+        ' is marked 전화번호없음 gets F최근메시지요약 for that row, followed by another F선택행읽기.
         If util.drLEFT(fpS.Cells(rowPOS, ipz.pos("문자", True, True)).Text, 6) = "전화번호없음" Then
-            Call iql(rowPOS)
-            Call iqy()
+            Call F최근메시지요약(rowPOS)
+            Call F선택행읽기()
         End If
 
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class Desk전자충전관리
     ''' Needs the active row to be selected in column 0 and its 수신처 text to start with 전화번호. The
     ''' first row picked in XBROW gives an ID (column 0) and a name (column 1); the name and the
     ''' region read for that ID are stored on the etcAldavel row keyed by the grid's KEY, with 증빙일 set
-    ''' to NOW(), and then iqy is called.
+    ''' to NOW(), and then F선택행읽기 is called.
     ''' </summary>
     Private Sub F회사로보내기(ByVal a As Object, ByVal b As System.EventArgs)
         Dim objBrow As XBROW, ssql As String
@@ -235,7 +235,7 @@ Partial Public Class Desk전자충전관리
 
             boo = UtilWebService.NoneQryHome(ssql, "")
 
-            iqy()
+            F선택행읽기()
 
         End If
 
@@ -248,8 +248,8 @@ Partial Public Class Desk전자충전관리
     End Sub
 
     Private Sub bt서비스등록_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt서비스등록.Click
-        ' The service-registration button runs irn with the same sender and arguments.
-        irn(a, b)
+        ' The service-registration button runs F업체정보복사 with the same sender and arguments.
+        F업체정보복사(a, b)
     End Sub
 
     Private Sub tb답변_TextChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles tb답변.TextChanged
@@ -355,15 +355,15 @@ Partial Public Class Desk전자충전관리
 
         If OCommMsgBank.is레코드읽기요청("DeskAldavel") Then
             Me.Focus()
-            iqy()
+            F선택행읽기()
         End If
 
         If OCommMsgBank.상호검색_전자충전용.Trim.Length > 0 Then
             tb검색.Text = OCommMsgBank.상호검색_전자충전용
             ' The shared value is cleared after copying it into tb검색, so each request is handled
-            ' once before iqj(-4) runs.
+            ' once before F목록읽기(-4) runs.
             OCommMsgBank.상호검색_전자충전용 = ""
-            iqj(-4)
+            F목록읽기(-4)
             Me.Focus()
         End If
 
@@ -419,7 +419,7 @@ Partial Public Class Desk전자충전관리
                     dr = Nothing
                     iob = False
 
-                    iqy()
+                    F선택행읽기()
                 End If
             End If
         Next

@@ -47,7 +47,7 @@ Partial Public Class Desk전자충전관리
         If bt저장보내기.Visible = True Then
             Select Case MsgBox(LNG(537), MsgBoxStyle.YesNoCancel, LNG(538))
                 Case MsgBoxResult.Yes
-                    irc(sender, e)
+                    bt저장보내기_Click(sender, e)
                 Case MsgBoxResult.No
                 Case Else
                     ' Setting Cancel keeps the form open, and the Exit Sub skips the closing

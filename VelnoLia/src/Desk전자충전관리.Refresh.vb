@@ -6,7 +6,7 @@ Imports common
 Partial Public Class Desk전자충전관리
 	Inherits System.Windows.Forms.Form
 
-	Private Sub iqh() '계좌조회
+	Private Sub F계좌조회() '계좌조회
         ' Leaves the grid and the row selection as they are when this check returns True.
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(3952) Then Exit Sub
         Dim i어댑터 As System.Data.OleDb.OleDbDataAdapter
@@ -120,26 +120,26 @@ Partial Public Class Desk전자충전관리
         Next
 
         ' Makes the client's row active, selects its first cell, scrolls it to the middle of the
-        ' view and passes its index to itn.
+        ' view and passes its index to F계좌행선택.
         If i자동충전금액 > -1 And Fp계좌조회S.RowCount > 0 Then
             Fp계좌조회S.SetActiveCell(i자동충전금액, 0)
             Fp계좌조회S.AddSelection(i자동충전금액, 0, 1, 1)
             Fp계좌조회.ShowRow(0, i자동충전금액, FarPoint.Win.Spread.VerticalPosition.Center)
-            itn(i자동충전금액)
+            F계좌행선택(i자동충전금액)
         End If
 
     End Sub
 
     ''' <summary>
-    ''' Stores the current time in inh and resets the message bank. It then runs iqj with ES while
-    ''' bt수정답하기 is hidden, and shows the button again once iqj returns.
+    ''' Stores the current time in inh and resets the message bank. It then runs F목록읽기 with ES while
+    ''' bt수정답하기 is hidden, and shows the button again once F목록읽기 returns.
     ''' </summary>
-    Private Sub iqi(Optional ByVal ES As Integer = -1) '입금자료
+    Private Sub F목록새로고침(Optional ByVal ES As Integer = -1) '입금자료
         inh = Now
         config.OCommMsgBank.set초기화(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848280))
 
         Me.bt수정답하기.Visible = False
-        iqj(ES)
+        F목록읽기(ES)
         Me.bt수정답하기.Visible = True
     End Sub
 End Class

@@ -18,7 +18,7 @@ Partial Public Class Desk전자충전관리
     ''' same cells. It also sets the row's visibility from the ctm충전완료제외 option, so it must run
     ''' again after that option changes.
     ''' </summary>
-    Private Sub iqk(ByVal row As Integer, Optional ByVal clearRow As Boolean = False)
+    Private Sub F행채우기(ByVal row As Integer, Optional ByVal clearRow As Boolean = False)
 
 #If Not Debug Then
         ' In release builds the method returns at once when this check is true, and the row keeps

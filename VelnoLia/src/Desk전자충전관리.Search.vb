@@ -6,12 +6,12 @@ Partial Public Class Desk전자충전관리
 #Region "리스트뷰"
 
     ''' <summary>
-    ''' Holds the mode of the most recent call to iqj, with the same -1 default.
+    ''' Holds the mode of the most recent call to F목록읽기, with the same -1 default.
     ''' </summary>
     Dim inb As Integer
     ''' <summary>
-    ''' When False, iqj compares the new rows with the previous snapshot and skips the redraw if
-    ''' nothing differs; when True, the comparison is bypassed and the grid is always rebuilt. iqj
+    ''' When False, F목록읽기 compares the new rows with the previous snapshot and skips the redraw if
+    ''' nothing differs; when True, the comparison is bypassed and the grid is always rebuilt. F목록읽기
     ''' resets it to False after every rebuild.
     ''' </summary>
     Dim ioa As Boolean
@@ -30,7 +30,7 @@ Partial Public Class Desk전자충전관리
     ''' the condition with util.SQL대표자_상호, and any other mode, or an empty search box, filters by
     ''' date. Only mode -1 runs the duplicate call-number check.
     ''' </summary>
-    Private Sub iqj(Optional ByVal mode As Integer = -1)
+    Private Sub F목록읽기(Optional ByVal mode As Integer = -1)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         inb = mode
 
@@ -144,7 +144,7 @@ Partial Public Class Desk전자충전관리
             Next kk
 
             ' Identical data leaves the grid untouched and skips the title update and the calls to
-            ' iqo and iqx.
+            ' F답변버튼표시 and F화면초기화.
             If paFind = False Then
                 GoTo continue5
             End If
@@ -242,7 +242,7 @@ Partial Public Class Desk전자충전관리
 
                 End If
                 ' Called only after every scratch field holds this row's values.
-                iqk(inCount, True)
+                F행채우기(inCount, True)
             End If
 
             row = Nothing
@@ -277,7 +277,7 @@ Partial Public Class Desk전자충전관리
 
             If ioy <> "Y" And ioy <> "D" Then
                 inCount = inCount + 1
-                iqk(inCount, True)
+                F행채우기(inCount, True)
 
                 ' The first row in this pass whose c_datetime date is not today gets a thick black
                 ' top border across all columns. This marks where older calls begin, and
@@ -298,8 +298,8 @@ Partial Public Class Desk전자충전관리
         End With
 
         ' Runs only after a full rebuild.
-        iqo(True)
-        iqx()
+        F답변버튼표시(True)
+        F화면초기화()
 ' Every path through the method ends here, so the wait cursor is always restored.
 continue5:
         Me.Cursor = System.Windows.Forms.Cursors.Arrow

@@ -14,13 +14,13 @@ Partial Public Class Desk전자충전관리
     ''' </summary>
     Private Sub F조회하기_준비(ByVal nRow As Integer)
     End Sub
-    Private Sub itn(ByVal nRow As Integer)
+    Private Sub F계좌행선택(ByVal nRow As Integer)
     End Sub
-    Private Sub isk(ByVal is편집종료 As Boolean)
+    Private Sub F편집종료(ByVal is편집종료 As Boolean)
     End Sub
-    Private Sub isy(ByVal a As Object, ByVal b As EventArgs)
+    Private Sub F검색실행(ByVal a As Object, ByVal b As EventArgs)
     End Sub
-    Private Sub isv(ByVal sKey As String, ByVal oValue As Object, ByVal is저장 As Boolean)
+    Private Sub F최근번호저장(ByVal sKey As String, ByVal oValue As Object, ByVal is저장 As Boolean)
     End Sub
     Private Function isu() As Boolean
         Return False

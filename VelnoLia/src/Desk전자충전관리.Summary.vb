@@ -9,23 +9,23 @@ Partial Public Class Desk전자충전관리
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' iow holds the order text that every row of fpAIS is cut from; ist also overwrites iok on
+    ''' iow holds the order text that every row of fpAIS is cut from; F입금충전요약 also overwrites iok on
     ''' every call that passes its first check.
     ''' </summary>
     Dim iok As String
     ''' <summary>
-    ''' These three lists run parallel to ipn: ist recreates all four on each call and adds exactly
+    ''' These three lists run parallel to ipn: F입금충전요약 recreates all four on each call and adds exactly
     ''' one entry to each, so index 0 of every list describes the same charge choice.
     ''' </summary>
     Dim ipo As List(Of Integer)
     ''' <summary>
-    ''' ist replaces ipx with an empty Collection at the start of every call that gets past the
+    ''' F입금충전요약 replaces ipx with an empty Collection at the start of every call that gets past the
     ''' eb(4084) check.
     ''' </summary>
     Dim ipx As Collection
 
     '선택행의 입금,충전요약 설정
-    Private Sub ist(ByVal a As Integer, ByVal b As Integer)
+    Private Sub F입금충전요약(ByVal a As Integer, ByVal b As Integer)
         ' Rows 0 to 10 of fpAIS are filled for row a of fpS in a fixed order: reset the buttons,
         ' cut each field out of iow, compare it with the deposit held in ipm, look the customer up
         ' on the host service and then the local database, and finally set the buttons; every Exit
@@ -220,7 +220,7 @@ Partial Public Class Desk전자충전관리
 
 
         '-1행 잔액
-        iqh()
+        F계좌조회()
 
         '그리드요약에서 상호,고객코드를 찾음-------------------------------------------------
         Dim ifu As String = util.STRT(read거래처정보(eb(863800)), eb(863812), "")
@@ -321,7 +321,7 @@ Partial Public Class Desk전자충전관리
         fpAIS.Cells(10, 2).ForeColor = Color.Red
         write거래처정보(ipm.충전기존, eb(865170))
         write거래처정보(iq, eb(865182))
-        ' Excluded orders, or orders whose six-character prefix matches, return here before isr
+        ' Excluded orders, or orders whose six-character prefix matches, return here before F충전버튼상태
         ' runs, with deposit selection and charge both disabled.
         If ipm.is처리제외여부 Or util.drLEFT(iow, 6) = eb(865194) Then
             bt입금선택.Enabled = False
@@ -347,9 +347,9 @@ Partial Public Class Desk전자충전관리
             bt입금선택.Text = eb(865322)
             bt충전.Enabled = False
         End If
-        ' isr is reached only from the deposited and not-deposited branches, never after an
+        ' F충전버튼상태 is reached only from the deposited and not-deposited branches, never after an
         ' earlier exit.
-        isr()
+        F충전버튼상태()
 
     End Sub
 

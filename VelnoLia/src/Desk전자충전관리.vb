@@ -6,7 +6,7 @@ Partial Public Class Desk전자충전관리
     ''' Issues the deposit tax invoice and returns True once the invoice rows are committed. On
     ''' False, ipw holds the message for the caller. On True, ipm.SEQ holds the new invoice number.
     ''' </summary>
-    Private Function itd() As Boolean
+    Private Function F입금계산서발행() As Boolean
         ' These are the search terms for the remark check further down. All four entries hold the
         ' same REG_전자Value.VAT2019 text.
         Dim i_value() As String = {REG_전자Value.VAT2019.ToString, REG_전자Value.VAT2019.ToString, REG_전자Value.VAT2019.ToString, REG_전자Value.VAT2019.ToString}
@@ -334,8 +334,8 @@ Partial Public Class Desk전자충전관리
 
         ipw = "전자 세금계산서 처리가 완료 되었습니다. " & ipm.입금일자4자리DOT & " " & CStr(ipm.SEQ)
 
-        ' isv is given the form name and the new invoice number.
-        isv("Desk.전자충전관리", CStr(ipm.SEQ), True)
+        ' F최근번호저장 is given the form name and the new invoice number.
+        F최근번호저장("Desk.전자충전관리", CStr(ipm.SEQ), True)
         ' True is returned even when the approval update failed, because the invoice itself was
         ' committed.
         Return True
