@@ -8,7 +8,7 @@ Partial Public Class Desk서비스메신저
     ''' screen untouched when the result equals the previous snapshot hqc cell by cell. Otherwise it
     ''' copies the result into hqd and hqc, filters hqd's view by the checked menu item, sizes fpS,
     ''' and walks the view twice: first calling or reserved rows, then the rest, passing each row's
-    ''' running position to hsa. Row values reach hsa only through shared fields such as hqq, hqx
+    ''' running position to F행표시. Row values reach F행표시 only through shared fields such as hqq, hqx
     ''' and hqv, so each pass reloads them from the current row before that call. Two passes over
     ''' the unfiltered result then fill the title bar, lb당일, lb평균처리시간 and config.x상담창_대기.
     ''' </summary>
@@ -291,7 +291,7 @@ Partial Public Class Desk서비스메신저
                 If dr("확정건방해") = "통화중" Then
                     ' For a row marked 통화중 in 확정건방해, the first unfinished row of the same customer
                     ' with a service number is looked up in the full result. Its service number,
-                    ' in brackets, replaces the company name in hqz before hsa is called.
+                    ' in brackets, replaces the company name in hqz before F행표시 is called.
                     n금일건방해받음 += 1
                     b금일건확인 = True
                     For m = 0 To hqe.DefaultView.Count - 1
@@ -349,7 +349,7 @@ Partial Public Class Desk서비스메신저
                         End If
                     End If
                 End If
-                hsa(n시작대상수, True)
+                F행표시(n시작대상수, True)
             End If
         Next
         ' Second pass: exactly the rows the first pass skipped, numbered after them.
@@ -383,7 +383,7 @@ Partial Public Class Desk서비스메신저
                 hqw = util.NullToStr(dr("대표자"))
                 hre = util.NullToStr(dr("FaxNo"))
                 hrf = util.NullToStr(dr("CustClass"))
-                hsa(n시작대상수, False)
+                F행표시(n시작대상수, False)
             End If
         Next
 

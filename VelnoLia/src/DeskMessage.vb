@@ -373,12 +373,12 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub htx(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm고객등급표시.Click
+    Private Sub ctm고객등급표시_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm고객등급표시.Click
         ctm고객등급표시.Checked = Not ctm고객등급표시.Checked
 
     End Sub
 
-    Private Sub hty(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm전체.Click, ctm일반QnA.Click, ctm용지주문검색날짜.Click, ctm전자인증서검색.Click, ctm모바일신청.Click, ctm쇼핑몰주문검색.Click, ctm기술요청검색.Click, ctm자동결제검색.Click, ctm휴대폰인증검색.Click
+    Private Sub ctm전체_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm전체.Click, ctm일반QnA.Click, ctm용지주문검색날짜.Click, ctm전자인증서검색.Click, ctm모바일신청.Click, ctm쇼핑몰주문검색.Click, ctm기술요청검색.Click, ctm자동결제검색.Click, ctm휴대폰인증검색.Click
         If 유효사용자(3512) = True Then
             Exit Sub
         End If
@@ -402,7 +402,7 @@ Partial Public Class Desk서비스메신저
         F전체읽기(-1)
     End Sub
 
-    Private Sub htz(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm완료답변제외.Click
+    Private Sub ctm완료답변제외_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm완료답변제외.Click
         '■ 구버젼은 빠져나간다.
         If hpy = False Then Exit Sub
 
@@ -411,13 +411,13 @@ Partial Public Class Desk서비스메신저
         F전체읽기(-1)
     End Sub
 
-    Private Sub hua(ByVal a As Object, ByVal b As System.Windows.Forms.MouseEventArgs) Handles tb답변.MouseMove, tb질문.MouseMove, fp.MouseMove
+    Private Sub tb답변_MouseMove(ByVal a As Object, ByVal b As System.Windows.Forms.MouseEventArgs) Handles tb답변.MouseMove, tb질문.MouseMove, fp.MouseMove
         If ctm푸쉬알람서비스.Checked = False Then
             hpl = Now()
         End If
     End Sub
 
-    Private Sub hub(ByVal a As Object, ByVal b As System.EventArgs) Handles tb답변.MouseHover, tb질문.MouseHover, fp.MouseHover
+    Private Sub tb답변_MouseHover(ByVal a As Object, ByVal b As System.EventArgs) Handles tb답변.MouseHover, tb질문.MouseHover, fp.MouseHover
     End Sub
 
 End Class

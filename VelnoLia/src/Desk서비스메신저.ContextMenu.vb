@@ -10,7 +10,7 @@ Partial Public Class Desk서비스메신저
 
     Dim hqi As Integer
 
-    Private Sub htl(ByVal a As Object, ByVal b As EventArgs) Handles ctmMAC검색.Click
+    Private Sub ctmMAC검색_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctmMAC검색.Click
 
         If m.Q(3488) Then Exit Sub
 
@@ -117,7 +117,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub htn(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람1.Click
+    Private Sub ctm알람1_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람1.Click
 
         hqi = 1
         ctm알람OFF.Checked = False
@@ -127,7 +127,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub hto(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람2.Click
+    Private Sub ctm알람2_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람2.Click
 
         hqi = 2
         ctm알람OFF.Checked = False
@@ -137,7 +137,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub htp(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람3.Click
+    Private Sub ctm알람3_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람3.Click
 
         hqi = 3
         ctm알람OFF.Checked = False
@@ -147,7 +147,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub htq(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람OFF.Click
+    Private Sub ctm알람OFF_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctm알람OFF.Click
 
         hqi = 9999
         ctm알람OFF.Checked = True
@@ -157,7 +157,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub htr(ByVal a As Object, ByVal b As EventArgs) Handles ctm관련MAC등록자료.Click
+    Private Sub ctm관련MAC등록자료_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctm관련MAC등록자료.Click
 
         If m.Q(3496) Then Exit Sub
 
@@ -192,7 +192,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub hts(ByVal a As Object, ByVal b As EventArgs) Handles ctm상호검색.Click
+    Private Sub ctm상호검색_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctm상호검색.Click
 
         If Not m.Q(3500) Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
@@ -228,7 +228,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub htt(ByVal a As Object, ByVal b As EventArgs) Handles ctm삭제.Click
+    Private Sub ctm삭제_Click(ByVal a As Object, ByVal b As EventArgs) Handles ctm삭제.Click
         If m.Q(3504) Then Exit Sub
 
 
@@ -243,7 +243,7 @@ Partial Public Class Desk서비스메신저
             Exit Sub
         End If
 
-        Call hsk()
+        Call F선택행입력세팅()
         If xJIGWON <> m.T(771718) And drLEFT(hqv, 7) <> m.T(771724) And drLEFT(hqv, 6) <> m.T(771742) And drLEFT(hqv, 6) <> m.T(771758) Then
 
             hqo = fpS.Cells(r, hqk.pos(m.T(771774), True, True)).Text
@@ -303,7 +303,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub htw(ByVal a As Object, ByVal b As KeyEventArgs) Handles tb검색.KeyUp
+    Private Sub tb검색_KeyUp(ByVal a As Object, ByVal b As KeyEventArgs) Handles tb검색.KeyUp
 
         hpl = Now
         If b.KeyCode = Keys.Return Then

@@ -140,11 +140,11 @@ Partial Public Class Desk서비스메신저
                 x서비스타이머_한번쉬기 = False
                 Return
             End If
-            ' The secondary messenger timer is paused while hsu runs and restarted afterwards,
+            ' The secondary messenger timer is paused while F자동새로고침 runs and restarted afterwards,
             ' so its ticks cannot interleave with the refresh.
             Me.tm보조메신저요청.Stop()
             If ck자동갱신.Visible AndAlso ck자동갱신.Checked AndAlso bt저장.Visible = False AndAlso lb평균처리시간라벨.Enabled Then
-                hsu()
+                F자동새로고침()
             End If
             Me.tm보조메신저요청.Start()
             db_time = Now
@@ -174,7 +174,7 @@ Partial Public Class Desk서비스메신저
 
     ''' <summary>
     ''' Removes everything before the "[교정]" marker from the selected question, saves it, and
-    ''' refreshes through hsk.
+    ''' refreshes through F선택행입력세팅.
     ''' </summary>
     Private Sub ctm질문내용교정_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm질문내용교정.Click
         If fpS.RowCount = 0 Then Return
@@ -212,7 +212,7 @@ Partial Public Class Desk서비스메신저
             End If
             pRec_원장.Rows(0).Item("질문") = 질문
             adapt.Update(pRec_원장)
-            hsk()
+            F선택행입력세팅()
 
         Catch ex As Exception
             ' Any failure, including an id with no row (Rows(0) throws), is reported together

@@ -32,7 +32,7 @@ Partial Public Class Desk서비스메신저
 
 #Region "shared 선언"
     '-------------------------------------------------------------------------------------------------
-    Private Sub hsa(ByVal iRow As Integer, Optional ByVal bClear As Boolean = False)
+    Private Sub F행표시(ByVal iRow As Integer, Optional ByVal bClear As Boolean = False)
         'iRow : 해당row
 
         If bClear Then

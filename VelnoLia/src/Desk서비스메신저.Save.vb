@@ -106,7 +106,7 @@ Partial Public Class Desk서비스메신저
             Return
         End If
 
-        hsk()
+        F선택행입력세팅()
         hql = CInt(fpS.Cells(rNo, hqk.pos("번호", True, True)).Value)
         ' hql is an Integer, so only a number is joined into this SQL.
         Dim sql As String = "SELECT * FROM " & hro & " WHERE 번호 = " & hql

@@ -11,14 +11,14 @@ Partial Public Class Desk서비스메신저
     ''' <summary>
     ''' The auto-refresh tick's reload (the same as the refresh with mode -1).
     ''' </summary>
-    Private Sub hsu()
+    Private Sub F자동새로고침()
         새로고침(-1)
     End Sub
 
     ''' <summary>
     ''' Loads the selected row's request into the input area before it is edited or deleted.
     ''' </summary>
-    Private Sub hsk()
+    Private Sub F선택행입력세팅()
         F입력내용세팅()
     End Sub
 
