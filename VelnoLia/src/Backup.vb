@@ -307,7 +307,7 @@ Public Class Backup
         conn = New OleDbConnection(config.ConnStr)
 
         conn.Open()
-        wa(conn)
+        F클라우드백업일시(conn)
         conn.Close()
 
         is폼로드OK = True
@@ -586,7 +586,7 @@ Public Class Backup
                             System.Diagnostics.Process.Start(실행파일, 실행문)
 
                             Initial.svWrite(conn, "클라우드백업완료", Format(config.x서버시계, "yyyy-MM-dd HH:mm:ss"), False, "")
-                            wa(conn)
+                            F클라우드백업일시(conn)
 
                             C클라우드백업_호스트기록.F기록(pc파일명, str_hostOK)
 
@@ -604,7 +604,7 @@ Public Class Backup
                                 k.UploadFile(pc파일명)
 
                                 Initial.svWrite(conn, "클라우드백업완료", Format(config.x서버시계, "yyyy-MM-dd HH:mm:ss"), False, "")
-                                wa(conn)
+                                F클라우드백업일시(conn)
 
                                 MainUt.F작업로그기록(conn, "클라우드안전백업완료-" & Format(config.x서버시계, "yyyy-MM-dd HH:mm:ss"), "", False)
                                 conn.Close()
@@ -1354,7 +1354,7 @@ Public Class Backup
     ''' characters from position 3 of the 19-character "yyyy-MM-dd HH:mm:ss" stamp written by
     ''' bt백업_Click.
     ''' </summary>
-    Private Sub wa(conn2 As OleDb.OleDbConnection)
+    Private Sub F클라우드백업일시(conn2 As OleDb.OleDbConnection)
 
         Dim str클라우드백업일시 As String = Initial.svRead(conn2, "클라우드백업완료", True)
 

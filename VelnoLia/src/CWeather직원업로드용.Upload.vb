@@ -33,7 +33,7 @@ Partial Public Class CWeather직원업로드용
         Dim vReginID() As Integer
         ' Element 0 becomes stnId and element 1 becomes regId in the request, so the returned
         ' array must hold at least two values.
-        vReginID = cyc(REGIONID)
+        vReginID = F지역행인덱스(REGIONID)
         str = "http://www.kma.go.kr/weather/forecast/mid-term-xml.jsp?stnId=" & vReginID(0) & "&regId=" & vReginID(1)
         GOODDATE = False
 

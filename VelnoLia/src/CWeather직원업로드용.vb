@@ -181,10 +181,10 @@ Partial Public Class CWeather직원업로드용
 
         Dim i时 As Integer = Now.Hour
         Dim d날짜 As Date = Now
-        ' The first two elements returned by cyc for the region are placed into the query of both
+        ' The first two elements returned by F지역행인덱스 for the region are placed into the query of both
         ' addresses.
         m인코딩키 = System.Web.HttpUtility.UrlEncode(m서비스키, System.Text.Encoding.GetEncoding(enOkNhWuVuCNOPbMVj.eaFkVdCf4(323164)))
-        Dim c주소 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323178) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323352) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323378) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323404) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323420) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323432)
+        Dim c주소 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323178) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323352) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323378) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323404) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323420) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323432)
 
         ' At 00:xx the hour becomes -1, so it is set to 23 and the date moves back one day
         ' before c주소1 is built.
@@ -194,7 +194,7 @@ Partial Public Class CWeather직원업로드용
             d날짜 = d날짜.AddDays(-1)
         End If
 
-        Dim c주소1 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323480) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323654) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323680) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323706) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323722) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323734)
+        Dim c주소1 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323480) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323654) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323680) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323706) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323722) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323734)
 
         Dim xURL As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323782) & c지역
 
@@ -223,14 +223,14 @@ Partial Public Class CWeather직원업로드용
         Dim d날짜 As Date = Now
         m인코딩키 = System.Web.HttpUtility.UrlEncode(m서비스키, System.Text.Encoding.GetEncoding(enOkNhWuVuCNOPbMVj.eaFkVdCf4(323796)))
 
-        Dim c주소 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323810) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323992) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324018) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324044) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324060) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324072)
+        Dim c주소 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(323810) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(323992) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324018) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324044) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324060) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324072)
         i时 = Now.Hour - 1
         If i时 < 0 Then
             i时 = 0
             d날짜 = d날짜.AddDays(-1)
         End If
 
-        Dim c주소1 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(324120) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324302) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324328) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324354) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324370) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324382)
+        Dim c주소1 As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(324120) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324302) & util.DTOC4(d날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324328) & util.STRZERO(i时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324354) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324370) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324382)
 
         Dim xURL As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4(324430) & c지역
 
@@ -279,18 +279,18 @@ Partial Public Class CWeather직원업로드용
             ' current hour; an earlier minute uses the precomputed previous hour and its date.
             If Now.Minute >= 38 Then
 
-                c주소 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(324486) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324660) & util.DTOC4(Now, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324686) & util.STRZERO(Now.Hour, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324712) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324728) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324740)
+                c주소 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(324486) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324660) & util.DTOC4(Now, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324686) & util.STRZERO(Now.Hour, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324712) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324728) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324740)
 
-                c주소1 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(324788) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324970) & util.DTOC4(Now, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324996) & util.STRZERO(Now.Hour, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325022) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325038) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325050)
+                c주소1 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(324788) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324970) & util.DTOC4(Now, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(324996) & util.STRZERO(Now.Hour, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325022) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325038) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325050)
 
                 F현재날씨XML_SUB_초단기실황_직원업로드(HostConn, c지역, xURL, c주소)
                 F현재날씨XML_SUB_초단기예보_직원업로드(HostConn, c지역, xURL1, c주소1)
 
             Else
 
-                c주소 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(325098) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325272) & util.DTOC4(d전시날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325298) & util.STRZERO(i전시时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325324) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325340) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325352)
+                c주소 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(325098) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325272) & util.DTOC4(d전시날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325298) & util.STRZERO(i전시时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325324) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325340) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325352)
 
-                c주소1 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(325400) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325582) & util.DTOC4(d전시날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325608) & util.STRZERO(i전시时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325634) & cyc(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325650) & cyc(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325662)
+                c주소1 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(325400) & m인코딩키 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325582) & util.DTOC4(d전시날짜, True) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325608) & util.STRZERO(i전시时, 2) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325634) & F지역행인덱스(c지역)(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325650) & F지역행인덱스(c지역)(1) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(325662)
 
                 F현재날씨XML_SUB_초단기실황_직원업로드(HostConn, c지역, xURL, c주소)
                 F현재날씨XML_SUB_초단기예보_직원업로드(HostConn, c지역, xURL1, c주소1)
@@ -305,7 +305,7 @@ Partial Public Class CWeather직원업로드용
     ''' Grid position of a region: items 1 and 2 of the first m지역목록 entry whose code matches, or
     ''' 62 and 125 when none does (as CWeatherWeb고객용다운로드.F행인덱스).
     ''' </summary>
-    Private Function cyc(ByVal 지역코드 As String) As Integer()
+    Private Function F지역행인덱스(ByVal 지역코드 As String) As Integer()
         For i As Integer = 0 To m지역목록.Count - 1
             If 지역코드 = m지역목록(i)(0) Then
                 Return New Integer() {m지역목록(i)(1), m지역목록(i)(2)}

@@ -6,7 +6,7 @@ Partial Module DBCreate
     ''' </summary>
     Public Function DBCreate1(ByVal cFILE As String, ByVal isServer As Boolean) As String
         ' YEAR is the main program's own template (the setup has none): MakeYearTable renames it to a year's table
-        ' (DBUtil.dfn), and YYCHECK fills and reads these columns.
+        ' (DBUtil.F양식테이블명), and YYCHECK fills and reads these columns.
         If cFILE = "YEAR" Then Return "CREATE TABLE YEAR (계정인덱스 int NOT NULL,연도 decimal(18,2),결산년도 decimal(18,2),개월수 decimal(18,2),월계 decimal(18,2),누계 decimal(18,2),일자 nvarchar(8))"
         Dim s As String = DBCreate1(cFILE)
         If isServer Then s = Replace(s, " memo", " ntext", , , CompareMethod.Binary)

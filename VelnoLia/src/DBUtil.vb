@@ -695,7 +695,7 @@ Module DBUtil
         Return aRes
     End Function
     ''' <summary>
-    ''' Creates next year's 연도 table if the cache lacks it. dfn picks the template name, DBCreate1
+    ''' Creates next year's 연도 table if the cache lacks it. F양식테이블명 picks the template name, DBCreate1
     ''' builds its CREATE statement, and the template name is replaced with the real one. For
     ''' Access, AUTOINCREMENT NOT NULL becomes COUNTER.
     ''' </summary>
@@ -706,7 +706,7 @@ Module DBUtil
         cmd = ParamConn.CreateCommand
         Dim strcreate As String
         If BeTable전체배열(str이월용) = False Then
-            str새로 = dfn(str이월용)
+            str새로 = F양식테이블명(str이월용)
             strcreate = DBCreate.DBCreate1(str새로, BooIF(XDB = "Access", False, True))
             strcreate = STRT(strcreate, "CREATE TABLE " & str새로, _
                                 "CREATE TABLE " & str이월용)
@@ -741,7 +741,7 @@ Module DBUtil
         Dim strcreate As String
         If StrASCAN(x전체테이블, str이월용) = -1 Then
 
-            str새로 = dfn(str이월용)
+            str새로 = F양식테이블명(str이월용)
             strcreate = DBCreate.DBCreate1(str새로, BooIF(XDB = "Access", False, True))
             strcreate = STRT(strcreate, "CREATE TABLE " & str새로, _
                                 "CREATE TABLE " & str이월용)
@@ -780,7 +780,7 @@ Module DBUtil
                 If bRes = False Then
                     ' Unlike the 연도 table above, these statements are not wrapped in Try and get
                     ' no COUNTER substitution. A failure propagates to the caller.
-                    str새로 = dfn(str이월용)
+                    str새로 = F양식테이블명(str이월용)
                     strcreate = DBCreate.DBCreate1(str새로, BooIF(XDB = "Access", False, True))
                     cmd.CommandText = STRT(strcreate, "CREATE TABLE " & str새로, _
                                     "CREATE TABLE " & str이월용)
@@ -815,7 +815,7 @@ Module DBUtil
     ''' BULGAE1; other lengths with that prefix give "". Any name matching no rule falls through to
     ''' YEAR.
     ''' </summary>
-    Private Function dfn(ByVal a As String) As String
+    Private Function F양식테이블명(ByVal a As String) As String
 
         If drLEFT(a, 2) = "gj" Then Return "Gaji"
         If drLEFT(a, 4) = "임직원" Then Return "Member"
