@@ -12,12 +12,12 @@ Partial Public Class Desk전자충전관리
     ''' Elapsed time since inh, recomputed on every tick and used for both the 30-second check and
     ''' the countdown text.
     ''' </summary>
-    Dim ink As TimeSpan
+    Dim 경과시간 As TimeSpan
     ''' <summary>
     ''' Previous poll snapshot of idx and emailAddr; F변경확인조회 compares it row by row with ioh, the latest
     ''' poll, and then replaces it with a copy of ioh.
     ''' </summary>
-    Dim iog As DataTable
+    Dim 이전폴링표 As DataTable
     Dim ioh As DataTable
 #End Region
 
@@ -73,14 +73,14 @@ Partial Public Class Desk전자충전관리
                 ' ansDay is stamped from the server-side date expression StrGetDate, not from the
                 ' client clock.
                 com.CommandText = "update EMailQuestion set ansDay=(" & StrGetDate & "),id=@id,writer=@writer,emailAddr=@emailAddr,subj=@subj,content=@content,stCode1=@stCode1,stCode2=@stCode2,stCode3=@stCode3,stCode4=@stCode4,mainNo=@mainNo,subNo=@subNo," & _
-                    "memberNum=@memberNum where idx=" & CStr(iom)
+                    "memberNum=@memberNum where idx=" & CStr(현재주문순번)
                 com.ExecuteNonQuery()
             Else '질문 저장
                 com.CommandText = "insert into EMailQuestion (id,writer,emailAddr,regDay,subj,content,stCode1,stCode2,stCode3,stCode4,mainNo,subNo,memberNum,portal) " & _
                     "values(@id,@writer,@emailAddr,(" & StrGetDate & "),@subj,@content,@stCode1,@stCode2,@stCode3,@stCode4,@mainNo,@subNo,@memberNum,@portal); SELECT SCOPE_IDENTITY()"
                 ' The identity is read in the same batch as the insert, so it stays in scope; the
-                ' result is stored in iom.
-                iom = CInt(com.ExecuteScalar())
+                ' result is stored in 현재주문순번.
+                현재주문순번 = CInt(com.ExecuteScalar())
             End If
         Catch chu As Exception
             ' After an error the connection is closed and the method returns, so nothing is sent
@@ -136,7 +136,7 @@ Partial Public Class Desk전자충전관리
         End If
     End Sub
     Private Sub bt새로고침_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt새로고침.Click
-        ioa = True
+        is강제갱신 = True
         F목록새로고침(-1)
         ' Parsed as Checked = (menu.Checked = False) And Visible: auto refresh restarts unless the
         ' "refresh then manual" menu item is ticked. The active row is then scrolled to the
@@ -154,8 +154,8 @@ Partial Public Class Desk전자충전관리
         If Not config.bDEBUG Then
             If F접근권한(4012) = False Then Return
         End If
-        ink = VB.Now.Subtract(inh)
-        If ink.TotalSeconds >= 30 Then
+        경과시간 = VB.Now.Subtract(inh)
+        If 경과시간.TotalSeconds >= 30 Then
             inh = VB.Now
             If config.x절전모드 Then Return
             If config.x서비스타이머_한번쉬기 Then config.x서비스타이머_한번쉬기 = False : Return
@@ -169,12 +169,12 @@ Partial Public Class Desk전자충전관리
         If ck자동갱신.Visible = False Or ck자동갱신.Checked = False Or bt저장보내기.Visible Then inh = VB.Now
         ' Example: 12.4 s elapsed gives CInt(17.6) = 18 shown. At 30.7 s the value is -1, so the
         ' text keeps its last value.
-        Dim x As Integer = CInt(30 - ink.TotalSeconds)
+        Dim x As Integer = CInt(30 - 경과시간.TotalSeconds)
         If x >= 0 Then ck자동갱신.Text = ToTIME(x, False)
     End Sub
     ''' <summary>
     ''' Cheap poll that reads only idx and emailAddr of open inquiries, and calls the full reload
-    ''' F목록새로고침(-1) only when the set or order changed. A database error leaves iog unchanged and skips
+    ''' F목록새로고침(-1) only when the set or order changed. A database error leaves 이전폴링표 unchanged and skips
     ''' the reload.
     ''' </summary>
     Private Sub F변경확인조회()
@@ -188,19 +188,19 @@ Partial Public Class Desk전자충전관리
         Catch ex As System.Data.OleDb.OleDbException
             Return
         End Try
-        If ioh.Rows.Count > 0 OrElse (iog IsNot Nothing AndAlso iog.Rows.Count > 0) Then
+        If ioh.Rows.Count > 0 OrElse (이전폴링표 IsNot Nothing AndAlso 이전폴링표.Rows.Count > 0) Then
             ' Both tables are sorted by idx descending, so a position-by-position comparison is
             ' enough. For example, [105,104] becoming [106,105,104] differs in count and triggers
             ' a reload.
-            If ioh.Rows.Count = iog.Rows.Count Then
+            If ioh.Rows.Count = 이전폴링표.Rows.Count Then
                 For i = 0 To ioh.Rows.Count - 1
-                    If ioh.Rows(i)("idx") <> iog.Rows(i)("idx") OrElse ioh.Rows(i)("emailAddr") <> iog.Rows(i)("emailAddr") Then xreturn = True : Exit For
+                    If ioh.Rows(i)("idx") <> 이전폴링표.Rows(i)("idx") OrElse ioh.Rows(i)("emailAddr") <> 이전폴링표.Rows(i)("emailAddr") Then xreturn = True : Exit For
                 Next
             Else
                 xreturn = True
             End If
         End If
-        iog = ioh.Copy
+        이전폴링표 = ioh.Copy
         If xreturn Then F목록새로고침(-1)
     End Sub
     ''' <summary>
@@ -231,7 +231,7 @@ Partial Public Class Desk전자충전관리
         tb답변자.BackColor = tb답변.BackColor
     End Sub
     Private Sub cb자주사용_SelectedIndexChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles cb자주사용.SelectedIndexChanged
-        If inx Then
+        If is로드완료 Then
             If cb자주사용.SelectedIndex >= 0 Then
                 ' Appends the chosen phrase on a new line and puts the caret at Length - 1.
                 tb답변.Text += vbCrLf + cb자주사용.Items(cb자주사용.SelectedIndex)
@@ -240,7 +240,7 @@ Partial Public Class Desk전자충전관리
         End If
     End Sub
     Private Sub dt1_ValueChanged(ByVal a As Object, ByVal b As System.EventArgs) Handles dt1.ValueChanged
-        If inx Then
+        If is로드완료 Then
             F목록새로고침(-1)
         End If
     End Sub
@@ -274,7 +274,7 @@ Partial Public Class Desk전자충전관리
     End Sub
     ''' <summary>
     ''' Copies the active row's 사번, cleaned 업체, 상호 and 현대번호 into config.xMAC복사 slots 0 to 3 and sets
-    ''' iom from 고유번호. ㈜ is removed and (농) becomes a double quote.
+    ''' 현재주문순번 from 고유번호. ㈜ is removed and (농) becomes a double quote.
     ''' </summary>
     Private Sub F업체정보복사(ByVal a As Object, ByVal b As System.EventArgs)
         If Not config.bDEBUG Then
@@ -286,7 +286,7 @@ Partial Public Class Desk전자충전관리
         Dim x상호 As String = fpS.Cells(xrw, ipz.pos("업체", True, True)).Text
         x상호 = STRT(x상호, "㈜", "")
         x상호 = STRT(x상호, "(농)", Chr(34))
-        iom = CInt(fpS.Cells(xrw, ipz.pos("고유번호", True, True)).Value)
+        현재주문순번 = CInt(fpS.Cells(xrw, ipz.pos("고유번호", True, True)).Value)
         config.xMAC복사(0) = fpS.Cells(xrw, ipz.pos("사번", True, True)).Text
         config.xMAC복사(1) = x상호 '업체,가맹점명
         config.xMAC복사(2) = fpS.Cells(xrw, ipz.pos("상호", True, True)).Text

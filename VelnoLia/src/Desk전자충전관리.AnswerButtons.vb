@@ -62,7 +62,7 @@ Partial Public Class Desk전자충전관리
         Cursor = Cursors.WaitCursor
 
         '답변DB에 저장할 값
-        iom = CInt(fpS.Cells(IntSelection, ipz.pos("qidx", True, True)).Value)
+        현재주문순번 = CInt(fpS.Cells(IntSelection, ipz.pos("qidx", True, True)).Value)
         iov = fpS.Cells(IntSelection, ipz.pos("qm", True, True)).Text
 
 
@@ -71,9 +71,9 @@ Partial Public Class Desk전자충전관리
         conn.Open()
 
         Dim comm As System.Data.OleDb.OleDbCommand = conn.CreateCommand()
-        ' ipl supplies the table name for every query on this screen, and iom is joined into the
+        ' ipl supplies the table name for every query on this screen, and 현재주문순번 is joined into the
         ' text as the key.
-        Dim iCmd As String = "select * from " + ipl + " where qidx=" + CStr(iom)
+        Dim iCmd As String = "select * from " + ipl + " where qidx=" + CStr(현재주문순번)
         Dim dAdapter As New System.Data.OleDb.OleDbDataAdapter(iCmd, conn)
         Dim dTable As New System.Data.DataTable
         Try
@@ -106,10 +106,10 @@ Partial Public Class Desk전자충전관리
                 ipc = util.NullToStr(.Item("ai"))  '답변업체정보
 
                 'To,From,횟수,고객이메일들(엮어서)
-                ipd = util.NullToStr(.Item("ms"))
-                ' ipm.Decoding fills ipm from the combined ms text. F충전결과답변 later reads ipm.충전수 from
+                수신문자원문 = util.NullToStr(.Item("ms"))
+                ' 현재주문.Decoding fills 현재주문 from the combined ms text. F충전결과답변 later reads 현재주문.충전수 from
                 ' this decoded state, so the reply template depends on this call running first.
-                ipm.Decoding(ipd)
+                현재주문.Decoding(수신문자원문)
 
                 ipe = util.NullToStr(.Item("mq"))
                 ' A null cflw2 or cflw3 becomes a number through util.NullToNum before
@@ -282,11 +282,11 @@ Partial Public Class Desk전자충전관리
         '-------------------------------------------
 
         '답변DB에 저장할 값
-        iom = CInt(fpS.Cells(IntSelection, ipz.pos("qidx", True, True)).Value)
+        현재주문순번 = CInt(fpS.Cells(IntSelection, ipz.pos("qidx", True, True)).Value)
 
 
         '답변DB에서 읽기
-        Dim iCmd As String = "select * from " + ipl + " where qidx=" + CStr(iom)
+        Dim iCmd As String = "select * from " + ipl + " where qidx=" + CStr(현재주문순번)
 
         Dim conn As New System.Data.OleDb.OleDbConnection(config.HostConnStr)
         conn.Open()
@@ -338,7 +338,7 @@ Partial Public Class Desk전자충전관리
                 Dim eComm As System.Data.OleDb.OleDbCommand = conn.CreateCommand()
                 ' The claim writes the in-progress marker into at. The grid row is then marked
                 ' "답변자" in blue, so others see the request is being handled.
-                eComm.CommandText = "update " + ipl + " set at=? where qidx=" + CStr(iom)
+                eComm.CommandText = "update " + ipl + " set at=? where qidx=" + CStr(현재주문순번)
                 eComm.Parameters.AddWithValue("?", "답변자")
                 eComm.ExecuteNonQuery()
 
@@ -382,8 +382,8 @@ Partial Public Class Desk전자충전관리
         If fpAIS.RowCount = 0 Or tb답변.ReadOnly = True Then Exit Sub
         ' The whole answer text is replaced. With 충전수 = 3 it becomes " [3건입력했습니다]". With 0 it
         ' becomes the failure note.
-        If ipm.충전수 > 0 Then
-            tb답변.Text = " [" + CStr(ipm.충전수) + "건입력했습니다]"
+        If 현재주문.충전수 > 0 Then
+            tb답변.Text = " [" + CStr(현재주문.충전수) + "건입력했습니다]"
         Else
             tb답변.Text = "[입력실패] "
         End If

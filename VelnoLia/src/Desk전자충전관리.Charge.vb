@@ -5,7 +5,7 @@ Partial Public Class Desk전자충전관리
     ''' Handles the charge button. It first checks that a line is selected and that the chosen
     ''' business matches iow's second field. It then clears four message strings and runs isu, F입금처리,
     ''' itc and F입금계산서발행 in turn, and lb안내 reports the first check that fails. F충전버튼상태 sets the charge,
-    ''' sales-slip and invoice buttons from ipm's counts. iss pulls one text segment out of iow.
+    ''' sales-slip and invoice buttons from 현재주문's counts. iss pulls one text segment out of iow.
     ''' </summary>
     Dim iow$
     Dim ipt$
@@ -56,14 +56,14 @@ Partial Public Class Desk전자충전관리
 
         ' For example, 충전수 = 0 resets the button to a green "충전", and 충전수 > 0 with dNo = 0 marks
         ' the slip button "매출전표*" in pink.
-        If ipm.충전수 > 0 Then
-            If ipm.dNo > 0 Then
+        If 현재주문.충전수 > 0 Then
+            If 현재주문.dNo > 0 Then
                 bt매출전표.Text = "매출전표"
                 bt매출전표.ForeColor = SystemColors.ControlText
                 If read거래처정보("거래처명") <> "" Then
                     bt전자계산서.Enabled = True
                     ' `And` evaluates both sides, and "완료" needs both VAT and SEQ to be positive.
-                    If ipm.VAT > 0 And ipm.SEQ > 0 Then
+                    If 현재주문.VAT > 0 And 현재주문.SEQ > 0 Then
                         bt전자계산서.Text = "계산서(完了)"
                         bt전자계산서.ForeColor = SystemColors.ControlText
                     Else

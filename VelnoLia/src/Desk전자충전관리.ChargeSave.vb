@@ -39,7 +39,7 @@ Partial Public Class Desk전자충전관리
         conn.Open()
 
         '주거래처 정보 변경
-        sql = "select 다구성, 입금여부, 충전정보, 충전기존 from iMSN" & iom
+        sql = "select 다구성, 입금여부, 충전정보, 충전기존 from iMSN" & 현재주문순번
         doS = New OleDbDataAdapter(sql, conn)
         dcS = New OleDbCommandBuilder(doS)
 
@@ -55,19 +55,19 @@ Partial Public Class Desk전자충전관리
         If dtS.Rows.Count > 0 Then
             With dtS.Rows(0)
 
-                ipd = NullToStr(.Item("다구성"))
+                수신문자원문 = NullToStr(.Item("다구성"))
                 ' 다구성 is only decoded here. The re-encoded result goes into 충전정보, so 다구성 itself is
                 ' left as it was.
-                ipm.Decoding(ipd)
+                현재주문.Decoding(수신문자원문)
 
                 ' A nonzero 충전기존 already in the data is kept; only a zero value is replaced from
                 ' JCHARGE.
-                If ipm.충전기존 = 0 Then
-                    ipm.충전기존 = drVAL(read거래처정보("JCHARGE"), True)
+                If 현재주문.충전기존 = 0 Then
+                    현재주문.충전기존 = drVAL(read거래처정보("JCHARGE"), True)
                 End If
-                ipm.충전코드 = "1"
-                ipm.충전수 = drVAL(read거래처정보("CHARGE"), True)
-                dtS.Rows(0).Item("충전정보") = ipm.Encoding
+                현재주문.충전코드 = "1"
+                현재주문.충전수 = drVAL(read거래처정보("CHARGE"), True)
+                dtS.Rows(0).Item("충전정보") = 현재주문.Encoding
             End With
 
             doS.Update(dtS)
@@ -88,8 +88,8 @@ Partial Public Class Desk전자충전관리
 
         ' Example: 충전기존 5000 and 충전수 3000 give zOldAmt 8000 and retAmt "금액 5000(기존) + 3000(충전) =
         ' 8000". The sum is written to 충전화일; 기존잔액 is selected but not changed.
-        Dim zOldAmt = ipm.충전기존 + ipm.충전수
-        Dim retAmt = "금액 " + ipm.충전기존.ToString + "(기존) + " + ipm.충전수.ToString +
+        Dim zOldAmt = 현재주문.충전기존 + 현재주문.충전수
+        Dim retAmt = "금액 " + 현재주문.충전기존.ToString + "(기존) + " + 현재주문.충전수.ToString +
                         "(충전) = " + zOldAmt.ToString
 
         If dt2.Rows.Count > 0 Then
@@ -106,7 +106,7 @@ Partial Public Class Desk전자충전관리
         F충전버튼상태()
         ' The label is blue with the amount only when 충전수 is positive. Zero or less shows the red
         ' prepaid text, yet the method still returns True because both updates already ran.
-        If ipm.충전수 > 0 Then
+        If 현재주문.충전수 > 0 Then
             lb안내.Text = "충전했습니다.                          " + retAmt
             lb안내.ForeColor = Color.Blue
         Else
@@ -119,7 +119,7 @@ Partial Public Class Desk전자충전관리
 
     End Function
     ''' <summary>
-    ''' Decodes row 0's 다구성 into a fresh COrderMsn rather than ipm, changes the one field named by
+    ''' Decodes row 0's 다구성 into a fresh COrderMsn rather than 현재주문, changes the one field named by
     ''' 항목, encodes it and saves it. When iregister is True, F선택행읽기 reruns after the save.
     ''' </summary>
     Private Sub hidenChange(ByVal 항목 As String, ByVal 값 As String, Optional ByVal iregister As Boolean = True)
@@ -130,16 +130,16 @@ Partial Public Class Desk전자충전관리
         Dim conn As OleDbConnection
         Dim sql As String
         conn = New OleDbConnection(HostConnStr)
-        sql = "select  * from iMsn" & iom
+        sql = "select  * from iMsn" & 현재주문순번
         do2 = New OleDbDataAdapter(sql, conn)
         dc2 = New OleDbCommandBuilder(do2)
         dt2 = New DataTable
         Try
             Dim msn As COrderMsn
             do2.Fill(dt2)
-            ipd = NullToStr(dt2.Rows(0).Item("다구성"))
+            수신문자원문 = NullToStr(dt2.Rows(0).Item("다구성"))
             msn = New COrderMsn
-            msn.Decoding(ipd)
+            msn.Decoding(수신문자원문)
 
             ' Numeric items change only when drVAL gives more than zero, so hidenChange("VAT",
             ' "0") keeps the old VAT. PAPER and PaperYn always set both fields, even to zero.
@@ -180,8 +180,8 @@ Partial Public Class Desk전자충전관리
 
             End Select
 
-            ipd = msn.Encoding
-            dt2.Rows(0).Item("다구성") = ipd
+            수신문자원문 = msn.Encoding
+            dt2.Rows(0).Item("다구성") = 수신문자원문
             do2.Update(dt2)
             If iregister Then
                 F선택행읽기()
@@ -201,7 +201,7 @@ Partial Public Class Desk전자충전관리
         dt1.Value = dt1.Value.AddDays(-1)
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ioa = True
+        is강제갱신 = True
         F선택행읽기()
     End Sub
 
@@ -243,14 +243,14 @@ Partial Public Class Desk전자충전관리
             ibu = fpS.Cells(ifp, ipz.pos("smsState", True, True)).Value
             '마지막 칸에 직접 hiden change
             F선택행읽기()
-            ipm.고객코드 = drVAL(arg(0), True)
-            ipd = ipm.Encoding
+            현재주문.고객코드 = drVAL(arg(0), True)
+            수신문자원문 = 현재주문.Encoding
             ' Single quotes are doubled so each value stays inside its SQL literal; ibu is
             ' appended as a number.
             retbox = "update iMSN set 지번 = '" + Replace(지번, "'", "''") +
                 "', box = '" + Replace(chasu, "'", "''") +
                 "', VCODE = '" + Replace(custcode, "'", "''") +
-                "', 다구성 = '" + Replace(ipd, "'", "''") +
+                "', 다구성 = '" + Replace(수신문자원문, "'", "''") +
                 "' where 번호 = " & ibu    '주거래처 변경
             a = UtilWebService.NoneQryHome(retbox, "")
             ' The grid is queried again whatever NoneQryHome returned.
@@ -283,8 +283,8 @@ Partial Public Class Desk전자충전관리
 
 
         F선택행읽기()
-        ipm.고객코드 = 0
-        vcode = ipm.Encoding
+        현재주문.고객코드 = 0
+        vcode = 현재주문.Encoding
         retbox = "update iMSN set 다구성 = '" + Replace(vcode, "'", "''") +
             "' where 번호 = " & ibu    '주거래처 변경
         Dim a As Boolean

@@ -25,7 +25,7 @@ Partial Public Class Desk전자충전관리
         ' line's 손익거래처코드.
         Dim accno As Int32 = drVAL(fpAIS.Cells(3, 2).Text, True)
 
-        Dim 주문일자 As String = util.SUBS(ipm.입금일자4자리DOT, 3, 10000000)
+        Dim 주문일자 As String = util.SUBS(현재주문.입금일자4자리DOT, 3, 10000000)
 
         Dim D As New IL91_BIGO2
 
@@ -38,12 +38,12 @@ Partial Public Class Desk전자충전관리
         Dim Sql As String
         ' A nonzero dNo means an earlier call assigned a number. If that date and number already
         ' exist in the ledger, F입금처리 returns True without booking a second time.
-        If ipm.dNo > 0 Then
-            Sql = "SELECT 입금번호,금액,비고원장,손익원장 FROM 원장" & util.drLEFT(주문일자, 2) & " WHERE 출도='" & 주문일자 & "' AND 입금번호=" & ipm.dNo
+        If 현재주문.dNo > 0 Then
+            Sql = "SELECT 입금번호,금액,비고원장,손익원장 FROM 원장" & util.drLEFT(주문일자, 2) & " WHERE 출도='" & 주문일자 & "' AND 입금번호=" & 현재주문.dNo
             Dim ad As New Data.OleDb.OleDbDataAdapter(Sql, cn)
             Dim dt As New DataTable : ad.Fill(dt)
             If dt.Rows.Count > 0 Then
-                ipu = "입금번호 = " & YEAR4(주문일자) & "-" & ipm.dNo : cn.Close() : Return True
+                ipu = "입금번호 = " & YEAR4(주문일자) & "-" & 현재주문.dNo : cn.Close() : Return True
             End If
         End If
 
@@ -53,7 +53,7 @@ Partial Public Class Desk전자충전관리
         For year As Integer = config.x서버시계.Year To config.x서버시계.Year - 1 Step -1
             Sql = "SELECT * FROM 원장" & cYY(year) & " WHERE 거래처코드=" & config.x가수금거래처 & " AND 예금주=? ORDER BY 출도"
             Dim da = New Data.OleDb.OleDbDataAdapter(Sql, cn)
-            da.SelectCommand.Parameters.AddWithValue("예금주", "" & ipm.예금주)
+            da.SelectCommand.Parameters.AddWithValue("예금주", "" & 현재주문.예금주)
             da.Fill(dt2)
         Next
 
@@ -61,7 +61,7 @@ Partial Public Class Desk전자충전관리
             Dim dr2 = dt2.Rows(0)
             ' Yes opens the earlier entry in TIOSHEET and booking continues afterwards. No aborts
             ' with ipu set.
-            If MsgBox("입금일자 = " & dr2("출도") & vbTab & dr2("상호") & " " & " " & "건 환급?", MsgBoxStyle.YesNo, ipm.예금주) = MsgBoxResult.Yes Then
+            If MsgBox("입금일자 = " & dr2("출도") & vbTab & dr2("상호") & " " & " " & "건 환급?", MsgBoxStyle.YesNo, 현재주문.예금주) = MsgBoxResult.Yes Then
                 Dim DBF As String = dr2("DBF")
                 Dim DNO As Int32 = dr2("입금번호")
                 Dim f As New TIOSHEET(DBF, DNO)
@@ -139,7 +139,7 @@ Partial Public Class Desk전자충전관리
         '.지정된 입금번호랑 리턴
         입금번호 = ILUTIL.F신규번호(cn, 주문일자)
         ' Storing the number in dNo makes a repeated call stop at the duplicate check above.
-        ipm.dNo = 입금번호
+        현재주문.dNo = 입금번호
         cmd.Parameters("입금번호").Value = 입금번호
         cmd.Parameters("수량").Value = 1
         cmd.Parameters("출도").Value = 주문일자
@@ -147,10 +147,10 @@ Partial Public Class Desk전자충전관리
         cmd.Parameters("거래처코드").Value = O회사거래처코드
         cmd.Parameters("손익거래처코드").Value = 3
         ' With 충전기존 30 and 충전수 20, 입출 is 50 and the text becomes "30 + 20 = 50".
-        Dim 입출 As Int32 = ipm.충전기존 + ipm.충전수
-        Dim 비고원장 = ipm.충전기존 &
+        Dim 입출 As Int32 = 현재주문.충전기존 + 현재주문.충전수
+        Dim 비고원장 = 현재주문.충전기존 &
                     " + " &
-                    ipm.충전수 & " = " &
+                    현재주문.충전수 & " = " &
                     입출
 
         cmd.Parameters("상품명").Value = 비고원장
@@ -190,23 +190,23 @@ Partial Public Class Desk전자충전관리
 
         '.비고코드
         cmd.Parameters("입금").Value = 0
-        cmd.Parameters("비고손익").Value = ipm.예금주 & " " & 주문일자 & " " & ipm.입금액.ToString
+        cmd.Parameters("비고손익").Value = 현재주문.예금주 & " " & 주문일자 & " " & 현재주문.입금액.ToString
         cmd.ExecuteNonQuery()
 
         ' An empty Cash ID shows a bare prompt, but both ledger lines stay written.
-        If ipm.ID1 = "" Then
+        If 현재주문.ID1 = "" Then
             MsgBox("?")
         Else
             Sql = "SELECT * FROM Cash WHERE ID = ?"
             ' The command builder derives the UPDATE statement that ad.Update uses to save the
             ' edited Cash row.
             Dim ad As New Data.OleDb.OleDbDataAdapter(Sql, cn) : Dim cbd As New Data.OleDb.OleDbCommandBuilder(ad)
-            ad.SelectCommand.Parameters.AddWithValue("ID", ipm.ID1)
+            ad.SelectCommand.Parameters.AddWithValue("ID", 현재주문.ID1)
             Dim dt As New DataTable : ad.Fill(dt)
             If dt.Rows.Count > 0 Then
                 dt.Rows(0)("입금번호") = 입금번호
                 dt.Rows(0)("비고") = 주문일자 & "☞DY☜ " & util.DTOC(config.x가상시계, False, 0) & " " & Format(config.x가상시계, "HH:mm") &
-                    " " & 입금거래인 & " " & fpAIS.Cells(3, 1).Text & " " & ipm.입금액 & " " & config.xID
+                    " " & 입금거래인 & " " & fpAIS.Cells(3, 1).Text & " " & 현재주문.입금액 & " " & config.xID
                 ad.Update(dt)
                 ' The refresh flag is raised only when a matching Cash row was found and updated.
                 config.OCommMsgBank.계좌조회갱신요청 = True

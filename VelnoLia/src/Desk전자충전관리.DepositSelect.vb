@@ -15,21 +15,21 @@ Partial Public Class Desk전자충전관리
     ''' Key (순번) of the current order's row in TB예약수신. Both payment handlers load that single row by
     ''' this value.
     ''' </summary>
-    Dim iom As Integer
+    Dim 현재주문순번 As Integer
     ''' <summary>
     ''' Raw 수신문자 text read from the order row. The cancel handler overwrites it with the re-encoded
     ''' text it writes back.
     ''' </summary>
-    Dim ipd As String
+    Dim 수신문자원문 As String
     ''' <summary>
     ''' Decoded current order. Its fields are checked before cancelling or applying a deposit, but
     ''' changes are written to a fresh decode of the stored text.
     ''' </summary>
-    Dim ipm As COrderMsn
+    Dim 현재주문 As COrderMsn
     ''' <summary>
     ''' Maps column names to column indexes in Fp계좌조회S. Every use passes True for both flags.
     ''' </summary>
-    Dim iqa As fp유틸
+    Dim fp계좌조회유틸 As fp유틸
 
     ''' <summary>
     ''' Clears a recorded deposit. The order must be selected, and paper approval and invoice fields
@@ -52,7 +52,7 @@ Partial Public Class Desk전자충전관리
             SIGN("체크 버튼 클릭해주세요", 2, "입금취소", True, False, True)
             Exit Sub
         End If
-        If ipm.용지승인여부 = "" Or ipm.계산서발행여부 = "" Then
+        If 현재주문.용지승인여부 = "" Or 현재주문.계산서발행여부 = "" Then
             MsgBox("용지 승인, 계산서 처리 필요합니다")
             Exit Sub
         End If
@@ -63,12 +63,12 @@ Partial Public Class Desk전자충전관리
 
         If MsgBox("입금완료 취소 후 입금요청 상태로 변환합니다." & vbCrLf & read거래처정보("상호") & vbCrLf & "ㅇㅇ" _
                   & vbCrLf & read거래처정보("전화번호") _
-                  & vbCrLf & "해제금액 : " & ipm.입금액,
+                  & vbCrLf & "해제금액 : " & 현재주문.입금액,
                   vbYesNo, "계좌송금 완료 취소 ") = vbNo Then Exit Sub
         ecnt = New OleDb.OleDbConnection(config.HostConnStr)
         ' The command builder generates the UPDATE from this SELECT, so the selected table needs a
         ' key column for Update to succeed.
-        F입금충전요약 = "SELECT * FROM TB예약수신 WHERE 순번= " & iom
+        F입금충전요약 = "SELECT * FROM TB예약수신 WHERE 순번= " & 현재주문순번
 
         espr = New OleDb.OleDbDataAdapter(F입금충전요약, ecnt)
         ecmb = New OleDb.OleDbCommandBuilder(espr)
@@ -76,23 +76,23 @@ Partial Public Class Desk전자충전관리
         Try
             espr.Fill(edt)
 
-            ' If no row matches iom, Rows(0) throws, and the empty Catch leaves the stored text
+            ' If no row matches 현재주문순번, Rows(0) throws, and the empty Catch leaves the stored text
             ' unchanged.
-            ipd = NullToStr(edt.Rows(0)("수신문자"))
+            수신문자원문 = NullToStr(edt.Rows(0)("수신문자"))
 
             '  소스에서 필드 다시 씀. 
             inm = New COrderMsn
-            ' Decoding the stored text, rather than reusing ipm, keeps whatever else the row holds
+            ' Decoding the stored text, rather than reusing 현재주문, keeps whatever else the row holds
             ' now. Only deposit status, payer, date and amount are reset, with the amount set to
             ' 0.
-            inm.Decoding(ipd)
+            inm.Decoding(수신문자원문)
             inm.입금여부 = ""
             inm.예금주 = ""
             inm.입금일자 = ""
             inm.입금액 = 0
-            ipd = inm.Encoding
+            수신문자원문 = inm.Encoding
 
-            edt.Rows(0)("수신문자") = ipd
+            edt.Rows(0)("수신문자") = 수신문자원문
             espr.Update(edt)
             ' Runs only after a successful Update, because any exception jumps straight to the
             ' Catch.
@@ -126,13 +126,13 @@ Partial Public Class Desk전자충전관리
                   vbYesNo, "전산 확인") = vbNo Then Exit Sub
         End If
         ina = Fp계좌조회S.ActiveRowIndex
-        id1 = Fp계좌조회S.Cells(ina, iqa.pos("ID1", True, True)).Text '입금자명 입금일자 순으로 위쪽에.
-        id2 = Fp계좌조회S.Cells(ina, iqa.pos("입금유무", True, True)).Text
-        id3 = Fp계좌조회S.Cells(ina, iqa.pos("거래처상호", True, True)).Text
-        id4 = Fp계좌조회S.Cells(ina, iqa.pos("입금액", True, True)).Text.Trim
+        id1 = Fp계좌조회S.Cells(ina, fp계좌조회유틸.pos("ID1", True, True)).Text '입금자명 입금일자 순으로 위쪽에.
+        id2 = Fp계좌조회S.Cells(ina, fp계좌조회유틸.pos("입금유무", True, True)).Text
+        id3 = Fp계좌조회S.Cells(ina, fp계좌조회유틸.pos("거래처상호", True, True)).Text
+        id4 = Fp계좌조회S.Cells(ina, fp계좌조회유틸.pos("입금액", True, True)).Text.Trim
         ' A non-blank 입금일자 on the loaded order means a payment is already recorded, so the prompt
         ' warns that it will be replaced.
-        If ipm.입금일자.Trim <> "" Then
+        If 현재주문.입금일자.Trim <> "" Then
             If MsgBox("오더에 입금정보가 있습니다" & vbLf & _
                        "기존입금자 : " & id2 & vbLf & _
                        "신규입금자 : " & id3 & vbLf & _
@@ -148,7 +148,7 @@ Partial Public Class Desk전자충전관리
         End If
 
         ecnt = New OleDb.OleDbConnection(config.HostConnStr)
-        wp = "SELECT * FROM TB예약수신 WHERE 순번= " & iom
+        wp = "SELECT * FROM TB예약수신 WHERE 순번= " & 현재주문순번
         espr = New OleDb.OleDbDataAdapter(wp, ecnt)
         ecmb = New OleDb.OleDbCommandBuilder(espr)
         edt = New DataTable
@@ -201,7 +201,7 @@ Partial Public Class Desk전자충전관리
     Private Sub ip계좌선택(yz As Integer)
         Dim in거래처입금금액 As Integer
         Dim in입금액 As Integer
-        in입금액 = CInt(drVAL(Fp계좌조회S.Cells(yz, iqa.pos("입금액", True, True)).Text, True))
+        in입금액 = CInt(drVAL(Fp계좌조회S.Cells(yz, fp계좌조회유틸.pos("입금액", True, True)).Text, True))
         in거래처입금금액 = CInt(drVAL(read거래처정보("입금액"), True))
 
         ' Acts as an equality test. Bank 50000 against order 50000 returns at once, while 50000

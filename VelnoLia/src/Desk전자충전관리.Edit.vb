@@ -7,7 +7,7 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Column of the last fpAI cell entered; fpAI_EditModeOn reads it once and resets it to 0.
     ''' </summary>
-    Dim iod As Integer
+    Dim fpAI진입열 As Integer
 
     ''' <summary>
     ''' Takes the row's pfCHARTID and pfPaCID cells (columns found by name through ipz.pos), loads
@@ -20,7 +20,7 @@ Partial Public Class Desk전자충전관리
 
 
             iov = fpS.Cells(row, ipz.pos("pfCHARTID", True, True)).Text
-            iom = fpS.Cells(row, ipz.pos("pfPaCID", True, True)).Text
+            현재주문순번 = fpS.Cells(row, ipz.pos("pfPaCID", True, True)).Text
 
             Dim cn As New OleDbConnection(config.HostShopConnStr)
             Dim da As OleDbDataAdapter
@@ -50,7 +50,7 @@ Partial Public Class Desk전자충전관리
 
                     ' Single quotes are doubled so the summary stays inside the SQL string
                     ' literal.
-                    sql = "UPDATE AP SET  LASTSSAA='" & Replace(sql1, "'", "''") & "' WHERE PaPID=" & iom
+                    sql = "UPDATE AP SET  LASTSSAA='" & Replace(sql1, "'", "''") & "' WHERE PaPID=" & 현재주문순번
                     Dim ok As Boolean = UtilWebService.NoneQryHome(sql, "")
 
                     dr = Nothing
@@ -142,7 +142,7 @@ Partial Public Class Desk전자충전관리
                     Dim xx As DialogResult = MsgBox("답 전송 전 문의확인 수정을 하여야 합니다.진행하시겠습니까?", MsgBoxStyle.YesNoCancel, "진행확인")
                     Select Case xx
                         Case DialogResult.Yes
-                            Dim sql1 As String = "UPDATE HSP SET HSPCHYN= 'NF' WHERE INUM=" & iom
+                            Dim sql1 As String = "UPDATE HSP SET HSPCHYN= 'NF' WHERE INUM=" & 현재주문순번
                             Dim ok As Boolean = UtilWebService.NoneQryHome(sql1, "")
 
                             F답변버튼표시(True)
@@ -225,11 +225,11 @@ Partial Public Class Desk전자충전관리
     End Sub
 
     ''' <summary>
-    ''' Only columns 1 and 2 get the highlighted editor with the cursor at the end. Resetting iod
+    ''' Only columns 1 and 2 get the highlighted editor with the cursor at the end. Resetting fpAI진입열
     ''' means edit mode reached without a new EnterCell is not highlighted.
     ''' </summary>
     Private Sub fpAI_EditModeOn(sender As Object, e As System.EventArgs) Handles fpAI.EditModeOn
-        Select Case iod
+        Select Case fpAI진입열
             Case 1, 2
                 Dim call1 As GeneralEditor = fpAI.EditingControl
 
@@ -238,7 +238,7 @@ Partial Public Class Desk전자충전관리
                 call1.EditModeCursorPosition = FarPoint.Win.EditModeCursorPosition.End
 
         End Select
-        iod = 0
+        fpAI진입열 = 0
     End Sub
 
     ''' <summary>
@@ -252,7 +252,7 @@ Partial Public Class Desk전자충전관리
     ''' Entering any fpAI cell starts editing at once, which raises EditModeOn with this column.
     ''' </summary>
     Private Sub fpAI_EnterCell(sender As Object, e As EnterCellEventArgs) Handles fpAI.EnterCell
-        iod = e.Column
+        fpAI진입열 = e.Column
 
         fpAI.EditMode = True
 

@@ -38,9 +38,9 @@ Partial Class Desk전자충전관리
                 ck자동갱신.Checked = False
                 체크값 = CBool(fpS.Cells(행, 필드).Value)
                 Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-                iom = CInt(fpS.Cells(행, ipz.pos("주문번호", True, True)).Value)
+                현재주문순번 = CInt(fpS.Cells(행, ipz.pos("주문번호", True, True)).Value)
                 연결 = New OleDbConnection(config.HostConnStr)
-                쿼리 = "SELECT * FROM [주문구비요청목록] WHERE [주문번호] = " & iom
+                쿼리 = "SELECT * FROM [주문구비요청목록] WHERE [주문번호] = " & 현재주문순번
                 어댑터 = New OleDbDataAdapter(쿼리, 연결)
                 빌더 = New OleDbCommandBuilder(어댑터)
                 테이블 = New DataTable()
@@ -49,31 +49,31 @@ Partial Class Desk전자충전관리
                 ' restores the cursor on that Return.
                 Try
                     어댑터.Fill(테이블)
-                    ipd = util.NullToStr(테이블.Rows(0).Item("구비사항"))
+                    수신문자원문 = util.NullToStr(테이블.Rows(0).Item("구비사항"))
                     ' The stored text is decoded before one flag is changed and the whole is
                     ' re-encoded, so only the clicked column's flag is set below.
-                    ipm.Decoding(ipd)
+                    현재주문.Decoding(수신문자원문)
                     Select Case 필드
                         Case ipz.pos("처리제외여부", True, True)
                             ' A tick stores 제외 and records the current user as 제외자. Clearing the
                             ' tick stores 정상 and still overwrites 제외자.
-                            ipm.처리제외여부 = util.StrIF(체크값, "제외", "정상")
-                            ipm.제외자 = config.xID
+                            현재주문.처리제외여부 = util.StrIF(체크값, "제외", "정상")
+                            현재주문.제외자 = config.xID
                         Case ipz.pos("입금여부", True, True)
                             ' The other four flags store 완료 when ticked and an empty string when
                             ' cleared.
-                            ipm.입금여부 = util.StrIF(체크값, "완료", "")
+                            현재주문.입금여부 = util.StrIF(체크값, "완료", "")
                         Case ipz.pos("계산서발행여부", True, True)
-                            ipm.계산서발행여부 = util.StrIF(체크값, "완료", "")
+                            현재주문.계산서발행여부 = util.StrIF(체크값, "완료", "")
                         Case ipz.pos("용지승인여부", True, True)
-                            ipm.용지승인여부 = util.StrIF(체크값, "완료", "")
+                            현재주문.용지승인여부 = util.StrIF(체크값, "완료", "")
                         Case ipz.pos("영남지사처리여부", True, True)
-                            ipm.영남지사처리여부 = util.StrIF(체크값, "완료", "")
+                            현재주문.영남지사처리여부 = util.StrIF(체크값, "완료", "")
                     End Select
                     ' The re-encoded text replaces the 구비사항 column, and the adapter's
                     ' builder-generated UPDATE writes it back.
-                    ipd = ipm.Encoding()
-                    테이블.Rows(0).Item("구비사항") = ipd
+                    수신문자원문 = 현재주문.Encoding()
+                    테이블.Rows(0).Item("구비사항") = 수신문자원문
                     어댑터.Update(테이블)
                     F선택행읽기()
                 Catch ex As Exception
@@ -119,7 +119,7 @@ Partial Class Desk전자충전관리
         충전기수 = 1
         기수당금액 = 충전금액
         Dim 본문 As String
-        Dim 충전수 As Integer = ipm.충전수
+        Dim 충전수 As Integer = 현재주문.충전수
         기수당충전수 = 충전수
         ' Amounts of 110000 or less stay a single unit with the full count. CInt rounds, so 250000
         ' gives 2.27, which becomes 2 units.
@@ -238,11 +238,11 @@ Partial Class Desk전자충전관리
 
     ''' <summary>
     ''' Resets the form to its empty state. It clears the question and answer boxes, puts 답변처리중 in
-    ''' the answer box, disables the input group, empties both sheets and starts a fresh ipm.
+    ''' the answer box, disables the input group, empties both sheets and starts a fresh 현재주문.
     ''' </summary>
     Private Sub F화면초기화()
         config.OCommMsgBank.set초기화("")
-        ipm = New COrderMsn
+        현재주문 = New COrderMsn
         ipe = "`"
         ios = """"
         bt휴대폰.ForeColor = SystemColors.ControlText

@@ -11,17 +11,17 @@ Partial Public Class Desk전자충전관리
     ''' One-shot flag checked by tm1Sec_Tick: when it is set, the next tick clears it and gives this
     ''' form focus.
     ''' </summary>
-    Dim inu As Boolean
+    Dim is포커스요청 As Boolean
     ''' <summary>
     ''' Set by fp_EditChange when a deposit cell is edited. F입금확인저장 writes nothing while this is
     ''' False and clears it once it has saved a row.
     ''' </summary>
-    Dim iob As Boolean
+    Dim is입금셀수정 As Boolean
     ''' <summary>
     ''' Column index recorded by fp_EnterCell and read by fp_EditModeOn. It is reset to 0 after use,
     ''' so the editor styling applies only to the edit that follows entering a cell.
     ''' </summary>
-    Dim ioc As Integer
+    Dim fp진입열 As Integer
 
     Private Sub fp_CellClick(ByVal a As Object, ByVal b As FarPoint.Win.Spread.CellClickEventArgs) Handles fp.CellClick
         If Me.fpS.RowCount = 0 Then Exit Sub
@@ -91,7 +91,7 @@ Partial Public Class Desk전자충전관리
 
     ''' <summary>
     ''' Reads the chosen JPG whole into memory and stores it in KakaoImg of the tblExCharge row
-    ''' whose SID is iom. On any error the cursor is restored and the message shown, and the
+    ''' whose SID is 현재주문순번. On any error the cursor is restored and the message shown, and the
     ''' completion message is skipped.
     ''' </summary>
     Private Sub imgUP_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles imgUP.Click
@@ -115,7 +115,7 @@ Partial Public Class Desk전자충전관리
                 sr1.Close()
                 Using conn As New OleDb.OleDbConnection(HostConnStr) '접속정보변수
                 conn.Open()
-                Dim sql As String = "UPDATE tblExCharge SET KakaoImg=? WHERE SID=" & iom
+                Dim sql As String = "UPDATE tblExCharge SET KakaoImg=? WHERE SID=" & 현재주문순번
                 Dim cm As New OleDb.OleDbCommand(sql, conn)
                 'Use ? as Parameter Holder
                 Dim objParam As OleDb.OleDbParameter
@@ -141,7 +141,7 @@ Partial Public Class Desk전자충전관리
     End Sub
 
     ''' <summary>
-    ''' Fetches KakaoImg for SID iom, saves it as a JPG under XDIR and opens it in the Windows image
+    ''' Fetches KakaoImg for SID 현재주문순번, saves it as a JPG under XDIR and opens it in the Windows image
     ''' viewer.
     ''' </summary>
     Private Sub imgDN_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles imgDN.Click
@@ -150,7 +150,7 @@ Partial Public Class Desk전자충전관리
             Dim byteImage As Byte()
             Using conn As New OleDb.OleDbConnection(HostConnStr) '접속정보변수
             conn.Open()
-            Dim sql As String = "SELECT KakaoImg FROM tblExCharge WHERE SID=" & iom
+            Dim sql As String = "SELECT KakaoImg FROM tblExCharge WHERE SID=" & 현재주문순번
             Dim cm As New OleDb.OleDbCommand(sql, conn)
             ' When no row matches or the column is NULL, TryCast yields Nothing and the user gets
             ' the no-photo message.
@@ -172,9 +172,9 @@ Partial Public Class Desk전자충전관리
                     objImage = Image.FromStream(objMemoryStream, True)
                 End Using
 
-                ' The file name depends only on iom, so a later download for the same SID
+                ' The file name depends only on 현재주문순번, so a later download for the same SID
                 ' overwrites the earlier file.
-                Dim fname As String = XDIR & "\kakao" & iom & ".jpg"
+                Dim fname As String = XDIR & "\kakao" & 현재주문순번 & ".jpg"
 
                 System.IO.File.WriteAllBytes(fname, byteImage)
 
@@ -286,7 +286,7 @@ Partial Public Class Desk전자충전관리
     End Sub
 
     Private Sub ctm입금검색_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm입금검색.Click
-        ' Requires a grid row selected in column 0. OCommMsgBank gets the messenger name, iom, the
+        ' Requires a grid row selected in column 0. OCommMsgBank gets the messenger name, 현재주문순번, the
         ' 상호 and 대표자 joined by a space, the 개시일자 and the keyword from F입금검색어, all set before
         ' DeskTeltaDex is opened.
         If fpS.RowCount = 0 Then Exit Sub
@@ -299,7 +299,7 @@ Partial Public Class Desk전자충전관리
         End If
 
         OCommMsgBank.Which메신저 = "Aldavel87"
-        OCommMsgBank.autokeyQNA = iom
+        OCommMsgBank.autokeyQNA = 현재주문순번
         OCommMsgBank.계좌검색열_상호 = read거래처정보("상호") & " " & read거래처정보("대표자")
         OCommMsgBank.계좌시작일자요청 = read거래처정보("개시일자")
         OCommMsgBank.계좌검색열_품명 = F입금검색어()
@@ -343,8 +343,8 @@ Partial Public Class Desk전자충전관리
     ''' </summary>
     Private Sub tm1Sec_Tick(ByVal a As Object, ByVal b As System.EventArgs) Handles tm1Sec.Tick
 
-        If inu Then
-            inu = False
+        If is포커스요청 Then
+            is포커스요청 = False
 
             Me.Focus()
 
@@ -377,10 +377,10 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Scans every row whose 입금명 cell reads exactly 입금명 and loads its tblExCharge row by KEY. It
     ''' decodes SMS, overwrites depositor, date and amount from the grid, re-encodes and writes
-    ''' back. iob is not rechecked inside the loop, so every matching row in the pass is saved.
+    ''' back. is입금셀수정 is not rechecked inside the loop, so every matching row in the pass is saved.
     ''' </summary>
     Private Sub F입금확인저장(Optional ByVal 포커스이동 As Boolean = True)
-        If Not Me.iob Then Exit Sub
+        If Not Me.is입금셀수정 Then Exit Sub
 
         Dim oda As OleDb.OleDbDataAdapter
         Dim int입금번호 As Integer
@@ -407,17 +407,17 @@ Partial Public Class Desk전자충전관리
                 If dt.Rows.Count > 0 Then
 
                     dr = dt.Rows(0)
-                    ipd = util.NullToStr(dr.Item("SMS"))
+                    수신문자원문 = util.NullToStr(dr.Item("SMS"))
 
-                    ipm.Decoding(ipd)
-                    ipm.예금주 = Me.fpS.Cells(i, ipz.pos("실명", True, True)).Text
-                    ipm.입금일자4자리DOT = Me.fpS.Cells(i, ipz.pos("입금일", True, True)).Text
-                    ipm.입금액 = CInt(util.drVAL(Me.fpS.Cells(i, ipz.pos("입금액", True, True)).Text, True))
-                    dr.Item("SMS") = ipm.Encoding
+                    현재주문.Decoding(수신문자원문)
+                    현재주문.예금주 = Me.fpS.Cells(i, ipz.pos("실명", True, True)).Text
+                    현재주문.입금일자4자리DOT = Me.fpS.Cells(i, ipz.pos("입금일", True, True)).Text
+                    현재주문.입금액 = CInt(util.drVAL(Me.fpS.Cells(i, ipz.pos("입금액", True, True)).Text, True))
+                    dr.Item("SMS") = 현재주문.Encoding
 
                     oda.Update(dt)
                     dr = Nothing
-                    iob = False
+                    is입금셀수정 = False
 
                     F선택행읽기()
                 End If
@@ -434,13 +434,13 @@ Partial Public Class Desk전자충전관리
                 ' Editing 입금명, 실명 or 입금가능액 blanks the row's 감싸주기 cell and marks a pending save,
                 ' which the next LeaveCell or Leave performs.
                 Me.fpS.Cells(rowpos, ipz.pos("감싸주기", True, True)).Text = ""
-                iob = True
+                is입금셀수정 = True
         End Select
     End Sub
 
     Private Sub fp_EnterCell(ByVal a As Object, ByVal b As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
-        ioc = b.Column
-        ' Entering a cell starts edit mode at once, which raises fp_EditModeOn with ioc already
+        fp진입열 = b.Column
+        ' Entering a cell starts edit mode at once, which raises fp_EditModeOn with fp진입열 already
         ' set.
         Me.fp.EditMode = True
     End Sub
@@ -454,7 +454,7 @@ Partial Public Class Desk전자충전관리
     End Sub
 
     Private Sub fp_EditModeOn(ByVal a As Object, ByVal b As System.EventArgs) Handles fp.EditModeOn
-        Select Case Me.ioc
+        Select Case Me.fp진입열
             ' The editing control is cast to GeneralEditor, turned GreenYellow, and the cursor
             ' placed at the start of the text.
             Case ipz.pos("입금명", True, True), ipz.pos("입금가능액", True, True), ipz.pos("실명", True, True)
@@ -463,7 +463,7 @@ Partial Public Class Desk전자충전관리
                 cell.BackColor = Color.GreenYellow
                 cell.EditModeCursorPosition = FarPoint.Win.EditModeCursorPosition.MoveToStart
         End Select
-        Me.ioc = 0
+        Me.fp진입열 = 0
     End Sub
 
 End Class

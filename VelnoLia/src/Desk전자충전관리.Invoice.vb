@@ -55,11 +55,11 @@ Partial Public Class Desk전자충전관리
             ipv = "거래처에 사업자등록번호가 입력되어야 합니다.거래처 관리에서 입력하십시요."
             Return False
         End If
-        If ipm.입금일자 = "" Then
+        If 현재주문.입금일자 = "" Then
             ipv = "기준 입금일을 알수가 없습니다. 다시 선택하십시요."
             Return False
         End If
-        If ipm.dNo = 0 Then
+        If 현재주문.dNo = 0 Then
             ipv = "당일 매출건 기준번호가 없습니다."
             Return False
         End If
@@ -73,16 +73,16 @@ Partial Public Class Desk전자충전관리
         cnn.Open()
         Try
 
-        ' A duplicate is any existing T전자계산서 row whose VAT번호 equals the current ipm.VAT. The
+        ' A duplicate is any existing T전자계산서 row whose VAT번호 equals the current 현재주문.VAT. The
         ' message reports the 상태 of the first matching row through VatUtil.P전자계산서상태.
-        strSQL = "select * from T전자계산서 where VAT번호=" & ipm.VAT
+        strSQL = "select * from T전자계산서 where VAT번호=" & 현재주문.VAT
 
         Dim da As New OleDbDataAdapter(strSQL, cnn)
         VatTbl = New DataTable
         da.Fill(VatTbl)
         If VatTbl.Rows.Count > 0 Then
             cnn.Close()
-            ipv = "당일건 " & ipm.입금일자4자리DOT & "건에 로그기록번호 " & ipm.dNo & "자료는 이미 작성했던 자료입니다" & vbCr & "이 자료는 현재 " & VatUtil.P전자계산서상태(VatTbl.Rows(0)("상태").ToString, False)
+            ipv = "당일건 " & 현재주문.입금일자4자리DOT & "건에 로그기록번호 " & 현재주문.dNo & "자료는 이미 작성했던 자료입니다" & vbCr & "이 자료는 현재 " & VatUtil.P전자계산서상태(VatTbl.Rows(0)("상태").ToString, False)
             Return False
         End If
         Dim sCMD As OleDbCommand = cnn.CreateCommand
@@ -147,9 +147,9 @@ Partial Public Class Desk전자충전관리
         ' Values are assigned by parameter name. A name that was not added above throws when it is
         ' looked up.
         sCMD.Parameters("@사업자번호").Value = VatUtil.sv공급자대체("사업자번호", "", COMPNO, False, Nothing)
-        sCMD.Parameters("@구분").Value = ipm.dNo
-        sCMD.Parameters("@순번").Value = ipm.입금일자4자리DOT
-        sCMD.Parameters("@담당자코드").Value = ipm.V고객코드
+        sCMD.Parameters("@구분").Value = 현재주문.dNo
+        sCMD.Parameters("@순번").Value = 현재주문.입금일자4자리DOT
+        sCMD.Parameters("@담당자코드").Value = 현재주문.V고객코드
         ' With n구분 set to 3, the first Case applies and @거래처코드 becomes 1. The values 2, 4 and 23
         ' would give 2.
         n구분 = 3
@@ -195,7 +195,7 @@ Partial Public Class Desk전자충전관리
         ' Only slot 1 carries data: the deposit date, ipn(0) with "전산유지비", the amount ipr and the
         ' tax ips. Quantity and unit price stay 0.
         i = 1
-        sCMD.Parameters("@작성년" & util.PSTR(i)).Value = ipm.입금일자4자리DOT
+        sCMD.Parameters("@작성년" & util.PSTR(i)).Value = 현재주문.입금일자4자리DOT
         sCMD.Parameters("@품목" & util.PSTR(i)).Value = ipn(0) & "전산유지비"
         sCMD.Parameters("@규격" & util.PSTR(i)).Value = ""
         sCMD.Parameters("@수량" & util.PSTR(i)).Value = 0
@@ -232,17 +232,17 @@ Partial Public Class Desk전자충전관리
             ' @@IDENTITY is read on the same open connection right after the insert, so it returns
             ' the key that insert generated. It must run before cnn is closed.
             sCMD.CommandText = "SELECT @@IDENTITY"
-            ipm.VAT = sCMD.ExecuteScalar()
+            현재주문.VAT = sCMD.ExecuteScalar()
         Catch ex As Exception
             cnn.Close()
             ipv = "문제발생:" & ex.Message
             Return False
         End Try
         cnn.Close()
-        ipv = "당일건 " & ipm.입금일자4자리DOT & "건에 대한 전산계산서작성을 완료 VAT번호=" & ipm.VAT
-        ' Runs only after the connection is closed and the new number is in ipm.VAT. The number is
+        ipv = "당일건 " & 현재주문.입금일자4자리DOT & "건에 대한 전산계산서작성을 완료 VAT번호=" & 현재주문.VAT
+        ' Runs only after the connection is closed and the new number is in 현재주문.VAT. The number is
         ' passed to F최근번호저장 under the key "VAT번호".
-        F최근번호저장("VAT번호", ipm.VAT, True)
+        F최근번호저장("VAT번호", 현재주문.VAT, True)
         Return True
     End Function
 End Class

@@ -17,7 +17,7 @@ Partial Public Class Desk전자충전관리
     ''' Saved width string for the main grid, three characters per column from the start, read by
     ''' F칼럼설정.
     ''' </summary>
-    Dim inl As String
+    Dim 주폭설정 As String
     ''' <summary>
     ''' inm holds the settings read in Load under key ino, with inn as the default; inq and inr feed
     ''' the two menu checks in F칼럼설정.
@@ -26,7 +26,7 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Raised only as the last step of Load, after every grid, control and timer has been set up.
     ''' </summary>
-    Dim inx As Boolean
+    Dim is로드완료 As Boolean
     Dim ipb As String
     ''' <summary>
     ''' Receives QNA배열 from a CL답변모음 built in Load.
@@ -82,17 +82,17 @@ Partial Public Class Desk전자충전관리
         F폼조정_독립(Me, drVAL(SUBS(inm, 9, 5), True), drVAL(SUBS(inm, 14, 5), True), drVAL(SUBS(inm, 5, 4), True), drVAL(SUBS(inm, 1, 4), True), False)
 
         ' Everything from position 19 onward is the column-width string.
-        inl = SUBS(inm, 19, 10000000)
+        주폭설정 = SUBS(inm, 19, 10000000)
         ' A saved width string shorter than the default, after trailing spaces are trimmed, is
         ' thrown away for the default one. A saved setting that covers fewer columns than the grid
         ' now has would otherwise leave the extra columns at the 50 fallback.
-        If inl.TrimEnd().Length < SUBS(inn, 19, 10000000).TrimEnd().Length Then
-            inl = SUBS(inn, 19, 10000000)
+        If 주폭설정.TrimEnd().Length < SUBS(inn, 19, 10000000).TrimEnd().Length Then
+            주폭설정 = SUBS(inn, 19, 10000000)
         End If
         '-------------------------------------------------------------------
-        iqa = New fp유틸(Fp계좌조회)
-        With iqa
-            ' The account grid is laid out from these four entries through iqa.
+        fp계좌조회유틸 = New fp유틸(Fp계좌조회)
+        With fp계좌조회유틸
+            ' The account grid is laid out from these four entries through fp계좌조회유틸.
             .spFIELD = New String(,) { _
                                {"상호", "", ""}, _
                                {"일자요일", "", ""}, _
@@ -167,7 +167,7 @@ Partial Public Class Desk전자충전관리
         ' 126.
         Fp계좌조회S.Columns(1).Width = Fp계좌조회.Width - Fp계좌조회S.Columns(0).Width - Fp계좌조회S.Columns(2).Width - Fp계좌조회S.Columns(3).Width - 20
         ' Hides every column from 입금주 through the last one.
-        Fp계좌조회S.Columns(iqa.pos("입금주", True, True), Fp계좌조회S.Columns.Count - 1).Visible = False
+        Fp계좌조회S.Columns(fp계좌조회유틸.pos("입금주", True, True), Fp계좌조회S.Columns.Count - 1).Visible = False
         Fp계좌조회S.RowHeader.Visible = False
         Fp계좌조회S.ColumnHeader.Visible = False
 
@@ -287,7 +287,7 @@ Partial Public Class Desk전자충전관리
         inh = Now()
 
         '--------------------------------------------------------------------------
-        inx = True
+        is로드완료 = True
     End Sub
 
     ''' <summary>
@@ -299,7 +299,7 @@ Partial Public Class Desk전자충전관리
         For n = 0 To fpS.Columns.Count - 1
             ' Column n reads three characters starting at n*3+1, so column 0 reads 1–3 and column
             ' 2 reads 7–9. A slice that gives 0 gets a width of 50.
-            c = drVAL(SUBS(inl, n * 3 + 1, 3), True)
+            c = drVAL(SUBS(주폭설정, n * 3 + 1, 3), True)
             fpS.Columns(n).Width = IIf(c = 0, 50, c)
         Next
 
@@ -340,7 +340,7 @@ Partial Public Class Desk전자충전관리
         ioy = "예시 연구소"
         ipb = "000-00-00000"
         ipc = "홍길동"
-        ipd = "예시시 예시구 예시로 1"
+        수신문자원문 = "예시시 예시구 예시로 1"
         ipe = "서비스"
         ioz = "소프트웨어"
         ipa = "http://www.sample.example"

@@ -87,13 +87,13 @@ Partial Public Class Desk전자충전관리
             If i입금 = 0 And (drAT입금(i계좌03, i입금자) Or _
                                     drAT입금(i계좌01, i입금자) Or _
                                     drAT입금(i계좌02, i입금자)) Then
-                Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848016), True, True)).BackColor = System.Drawing.Color.OrangeRed
-                Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848026), True, True)).ForeColor = System.Drawing.Color.White
+                Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848016), True, True)).BackColor = System.Drawing.Color.OrangeRed
+                Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848026), True, True)).ForeColor = System.Drawing.Color.White
                 ' The phone cells are highlighted only when the client phone equals the first ten
                 ' characters of that column.
                 If i전화ID = drLEFT(NullToStr(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848036))), 10) Then
-                    Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848056), True, True)).BackColor = System.Drawing.Color.OrangeRed
-                    Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848064), True, True)).ForeColor = System.Drawing.Color.White
+                    Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848056), True, True)).BackColor = System.Drawing.Color.OrangeRed
+                    Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848064), True, True)).ForeColor = System.Drawing.Color.White
                 End If
 
                 ' If several highlighted rows carry the client ID, the last one wins. That is the
@@ -103,18 +103,18 @@ Partial Public Class Desk전자충전관리
                 End If
             End If
 
-            ' Each column index comes from iqa.pos using a name string.
-            Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848090), True, True)).Text = i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848100))
-            Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848110), True, True)).Text = NullToStr(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848118))) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848138) & NullToStr(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848144)))
-            Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848164), True, True)).Text = NullToStr(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848174)))
-            Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848188), True, True)).Text = TRA(NullToNum(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848198))), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848216), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848250), 0, -1)
+            ' Each column index comes from fp계좌조회유틸.pos using a name string.
+            Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848090), True, True)).Text = i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848100))
+            Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848110), True, True)).Text = NullToStr(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848118))) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848138) & NullToStr(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848144)))
+            Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848164), True, True)).Text = NullToStr(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848174)))
+            Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848188), True, True)).Text = TRA(NullToNum(i자료(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848198))), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848216), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848250), 0, -1)
 
             ' A zero deposit value shows a fixed text. Any other value is written as the number
             ' itself.
             If i입금 = 0 Then
-                Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848256), True, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848264)
+                Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848256), True, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848264)
             Else
-                Fp계좌조회S.Cells(i행, Me.iqa.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848272), True, True)).Text = i입금
+                Fp계좌조회S.Cells(i행, Me.fp계좌조회유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(848272), True, True)).Text = i입금
             End If
             i자료 = Nothing
         Next

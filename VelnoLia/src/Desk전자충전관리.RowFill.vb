@@ -11,7 +11,7 @@ Partial Public Class Desk전자충전관리
 
     ''' <summary>
     ''' Fills one row of the fpS grid from the form's current record fields (ioy, iop, ioq, iow,
-    ''' iox, ior, ios, iou, iov, ipc, ipd, ipe, ipf, ion) and from ipm, which is loaded from ipd
+    ''' iox, ior, ios, iou, iov, ipc, 수신문자원문, ipe, ipf, ion) and from 현재주문, which is loaded from 수신문자원문
     ''' partway through. Every column is found by header key through ipz.pos, so the method does not
     ''' depend on column order. Colours are applied in layers: status, age, work type, keyword
     ''' matches in iow, then the paid and excluded states. Later layers override earlier ones on the
@@ -80,15 +80,15 @@ Partial Public Class Desk전자충전관리
         ' thisMonth, a marker and those seven characters are appended, so dates from other months
         ' stay identifiable.
         fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850592), True, True)).Text = util.SUBS(iop, 9, 10000000) + util.StrIF(util.drLEFT(iop, 7) = thisMonth, "", enOkNhWuVuCNOPbMVj.eaFkVdCf4(850602) + util.drLEFT(iop, 7))
-        ' ink is the elapsed time since iop. CDate throws if iop cannot be parsed as a date, and
+        ' 경과시간 is the elapsed time since iop. CDate throws if iop cannot be parsed as a date, and
         ' that exception is not caught here.
-        ink = Now.Subtract(CDate(iop))
+        경과시간 = Now.Subtract(CDate(iop))
 
         ' These dates are compared as strings, which orders them correctly only because both sides
         ' use the same fixed-width DTOC4 layout. Rows dated before the dt1 filter date are greyed.
         If util.drLEFT(iop, 10) < util.DTOC4(dt1.Value, False) Then
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850608), True, True)).BackColor = Color.White : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850618), True, True)).ForeColor = Color.LightGray
-        ElseIf ioy = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850628) And ink.TotalMinutes >= 10 Then
+        ElseIf ioy = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850628) And 경과시간.TotalMinutes >= 10 Then
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850636), True, True)).BackColor = Color.Red : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850646), True, True)).ForeColor = Color.White
         Else
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850656), True, True)).BackColor = Color.White : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850666), True, True)).ForeColor = SystemColors.ControlText
@@ -123,36 +123,36 @@ Partial Public Class Desk전자충전관리
         End If
         fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850796), True, True)).Text = iss()
 
-        ' Decoding(ipd) loads ipm's fields. Every ipm read below depends on this call coming
+        ' Decoding(수신문자원문) loads 현재주문's fields. Every 현재주문 read below depends on this call coming
         ' first.
-        ipm.Decoding(ipd)
-        ' Each flag from ipm becomes a checkbox value by comparing it with one marker string. Any
+        현재주문.Decoding(수신문자원문)
+        ' Each flag from 현재주문 becomes a checkbox value by comparing it with one marker string. Any
         ' other value, including empty, gives False.
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850810), True, True)).Value = util.BooIF(ipm.처리제외여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850818), True, False)
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850824), True, True)).Text = ipm.제외자
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850834), True, True)).Value = util.BooIF(ipm.입금여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850842), True, False)
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850848), True, True)).Value = util.BooIF(ipm.계산서발행여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850858), True, False)
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850810), True, True)).Value = util.BooIF(현재주문.처리제외여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850818), True, False)
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850824), True, True)).Text = 현재주문.제외자
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850834), True, True)).Value = util.BooIF(현재주문.입금여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850842), True, False)
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850848), True, True)).Value = util.BooIF(현재주문.계산서발행여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850858), True, False)
 
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850864), True, True)).Value = util.BooIF(ipm.영남지사처리여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850876), True, False)
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850882), True, True)).Value = util.BooIF(ipm.충전수 > 0, True, False)
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850890), True, True)).Text = ipm.예금주
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850900), True, True)).Text = ipm.입금일자4자리DOT
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850910), True, True)).Text = util.TRA(CDec(ipm.입금액), enOkNhWuVuCNOPbMVj.eaFkVdCf4(850920), enOkNhWuVuCNOPbMVj.eaFkVdCf4(850946), -1, -1)
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850952), True, True)).Text = ipm.dNo
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850962), True, True)).Text = ipm.V고객코드
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850976), True, True)).Text = ipm.VAT
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850986), True, True)).Text = ipm.SEQ
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850996), True, True)).Text = ipm.PAPER
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851010), True, True)).Text = ipm.FWORK
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850864), True, True)).Value = util.BooIF(현재주문.영남지사처리여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850876), True, False)
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850882), True, True)).Value = util.BooIF(현재주문.충전수 > 0, True, False)
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850890), True, True)).Text = 현재주문.예금주
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850900), True, True)).Text = 현재주문.입금일자4자리DOT
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850910), True, True)).Text = util.TRA(CDec(현재주문.입금액), enOkNhWuVuCNOPbMVj.eaFkVdCf4(850920), enOkNhWuVuCNOPbMVj.eaFkVdCf4(850946), -1, -1)
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850952), True, True)).Text = 현재주문.dNo
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850962), True, True)).Text = 현재주문.V고객코드
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850976), True, True)).Text = 현재주문.VAT
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850986), True, True)).Text = 현재주문.SEQ
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850996), True, True)).Text = 현재주문.PAPER
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851010), True, True)).Text = 현재주문.FWORK
 
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851024), True, True)).Text = ipm.충전코드
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851036), True, True)).Text = ipm.충전기존
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851048), True, True)).Text = ipm.충전수
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851024), True, True)).Text = 현재주문.충전코드
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851036), True, True)).Text = 현재주문.충전기존
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851048), True, True)).Text = 현재주문.충전수
 
         ' statusKey joins the payment flag, the invoice flag and a marker for whether 충전수 is
         ' positive. The row-hiding and highlight rules below match this combined key.
-        Dim statusKey As String = ipm.입금여부 + ipm.계산서발행여부
-        If ipm.충전수 > 0 Then
+        Dim statusKey As String = 현재주문.입금여부 + 현재주문.계산서발행여부
+        If 현재주문.충전수 > 0 Then
             statusKey = statusKey + enOkNhWuVuCNOPbMVj.eaFkVdCf4(851058)
         Else
             statusKey = statusKey + enOkNhWuVuCNOPbMVj.eaFkVdCf4(851064)
@@ -180,9 +180,9 @@ Partial Public Class Desk전자충전관리
             If fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851148), True, True)).Value = False Then fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851158), True, True)).BackColor = Color.OrangeRed
         End If
 
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851168), True, True)).Text = iom
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851168), True, True)).Text = 현재주문순번
         fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851186), True, True)).Text = iov
-        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851196), True, True)).Text = ipd
+        fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851196), True, True)).Text = 수신문자원문
         fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851214), True, True)).Text = ipe
         fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851232), True, True)).Text = ""
 
@@ -205,7 +205,7 @@ Partial Public Class Desk전자충전관리
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851342), True, True)).ForeColor = Color.Black
         End If
 
-        ' The font is cleared here because only the OrangeRed branch below sets iol. Without this
+        ' The font is cleared here because only the OrangeRed branch below sets 강조행폰트. Without this
         ' reset, a row refilled with a different iow would keep that font.
         fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851352), True, True)).Font = Nothing
 
@@ -231,7 +231,7 @@ Partial Public Class Desk전자충전관리
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851754), True, True)).BackColor = Color.Black : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851766), True, True)).ForeColor = Color.White
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851778), True, True)).BackColor = Color.Black : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851788), True, True)).ForeColor = Color.White
         ElseIf util.drAT(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851798), iow, False) > 0 Then
-            fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851814), True, True)).BackColor = Color.OrangeRed : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851826), True, True)).ForeColor = Color.White : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851838), True, True)).Font = iol
+            fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851814), True, True)).BackColor = Color.OrangeRed : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851826), True, True)).ForeColor = Color.White : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851838), True, True)).Font = 강조행폰트
         ElseIf util.drLEFT(iov, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(851850) Then
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851856), True, True)).BackColor = Color.Goldenrod : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851868), True, True)).ForeColor = Color.White
         Else
@@ -243,12 +243,12 @@ Partial Public Class Desk전자충전관리
 
         ' A record that is paid, invoiced and topped up is reset to plain white and black,
         ' overriding the keyword and ion colours.
-        If ipm.is입금여부 And ipm.충전수 > 0 And ipm.is계산서발행여부 Then
+        If 현재주문.is입금여부 And 현재주문.충전수 > 0 And 현재주문.is계산서발행여부 Then
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851946), True, True)).BackColor = Color.White : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851958), True, True)).ForeColor = Color.Black
         End If
         ' Excluded records are checked last, so greying them wins over every earlier colour in
         ' this method.
-        If ipm.is처리제외여부 Then
+        If 현재주문.is처리제외여부 Then
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851970), True, True)).BackColor = Color.White : fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851982), True, True)).ForeColor = Color.LightGray
             fpS.Cells(row, ipz.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851994), True, True)).ForeColor = Color.LightGray
         End If

@@ -8,22 +8,22 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Holds the mode of the most recent call to F목록읽기, with the same -1 default.
     ''' </summary>
-    Dim inb As Integer
+    Dim 최근조회모드 As Integer
     ''' <summary>
     ''' When False, F목록읽기 compares the new rows with the previous snapshot and skips the redraw if
     ''' nothing differs; when True, the comparison is bypassed and the grid is always rebuilt. F목록읽기
     ''' resets it to False after every rebuild.
     ''' </summary>
-    Dim ioa As Boolean
+    Dim is강제갱신 As Boolean
     ''' <summary>
     ''' Copy of the table from the last rebuild, kept only so the next load can be compared against
     ''' it.
     ''' </summary>
-    Dim ioe As DataTable
+    Dim 이전조회표 As DataTable
     ''' <summary>
     ''' Table filled by the latest query; the grid is built from its DefaultView.
     ''' </summary>
-    Dim iof As DataTable
+    Dim 조회표 As DataTable
 
     ''' <summary>
     ''' Loads the rows and redraws the grid. A mode of 0 or -2 searches by customer name, -4 builds
@@ -32,7 +32,7 @@ Partial Public Class Desk전자충전관리
     ''' </summary>
     Private Sub F목록읽기(Optional ByVal mode As Integer = -1)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        inb = mode
+        최근조회모드 = mode
 
         Dim paChangeRow As Integer
         Dim z1 As Integer
@@ -81,32 +81,32 @@ Partial Public Class Desk전자충전관리
         ' message is reported and the method carries on.
         Try
             ad = New OleDbDataAdapter(sSql, conn)
-            iof = New DataTable()
-            ad.Fill(iof)
+            조회표 = New DataTable()
+            ad.Fill(조회표)
         Catch e As Exception
             util.F에러리포트("Lookup_Pchartno테이블오류" & e.Message, "", False)
         Finally
             conn.Close()
         End Try
 
-        ' An empty result clears the grid and jumps to the end, so ioe keeps the earlier snapshot.
-        If iof.Rows.Count = 0 Then
+        ' An empty result clears the grid and jumps to the end, so 이전조회표 keeps the earlier snapshot.
+        If 조회표.Rows.Count = 0 Then
             fpS.RowCount = 0
             GoTo continue5
         End If
 
-        iof.DefaultView.RowFilter = Nothing
+        조회표.DefaultView.RowFilter = Nothing
         ' Rows are shown newest first by AA02; any filter left on the view is removed beforehand.
-        iof.DefaultView.Sort = "AA02 DESC"
+        조회표.DefaultView.Sort = "AA02 DESC"
 
         '기존 데이터와 새데이터를 비교해서 달라진것이 있으면 진행, 없으면 그대로.
         'db는 겹칠수 있지만 내용은 다를수 없다.
         '변경 할 필요 없는 데이터는 제외.
-        If ioa = False AndAlso iof.Rows.Count > 0 AndAlso _
-               iof.Rows.Count = ioe.Rows.Count Then
-            For kk As Integer = 0 To iof.Rows.Count - 1
-                For jj As Integer = 0 To iof.Columns.Count - 1
-                    Dim col1 As String = iof.Columns(jj).ColumnName.ToLower
+        If is강제갱신 = False AndAlso 조회표.Rows.Count > 0 AndAlso _
+               조회표.Rows.Count = 이전조회표.Rows.Count Then
+            For kk As Integer = 0 To 조회표.Rows.Count - 1
+                For jj As Integer = 0 To 조회표.Columns.Count - 1
+                    Dim col1 As String = 조회표.Columns(jj).ColumnName.ToLower
                     Dim tctc As Object
                     Dim tctc2 As Object
 
@@ -115,19 +115,19 @@ Partial Public Class Desk전자충전관리
                         col1 = "receive_yn" OrElse col1 = "transfered" OrElse col1 = "c_dateep" OrElse _
                         col1 = "c_timeep" OrElse col1 = "c_yn_saved" Then
 
-                        tctc = util.NullToStr(iof.Rows(kk).Item(jj))
-                        tctc2 = util.NullToStr(ioe.Rows(kk).Item(jj))
+                        tctc = util.NullToStr(조회표.Rows(kk).Item(jj))
+                        tctc2 = util.NullToStr(이전조회표.Rows(kk).Item(jj))
 
                     ElseIf col1 = "c_no" OrElse col1 = "custno" Then
-                        tctc = util.NullToNum(iof.Rows(kk).Item(jj))
-                        tctc2 = util.NullToNum(ioe.Rows(kk).Item(jj))
+                        tctc = util.NullToNum(조회표.Rows(kk).Item(jj))
+                        tctc2 = util.NullToNum(이전조회표.Rows(kk).Item(jj))
                     ElseIf col1 = "dr_memo" Then
                         tctc = ""
                         tctc2 = ""
 
                     Else
-                        tctc = util.NullToStr(iof.Rows(kk).Item(jj))
-                        tctc2 = util.NullToStr(ioe.Rows(kk).Item(jj))
+                        tctc = util.NullToStr(조회표.Rows(kk).Item(jj))
+                        tctc2 = util.NullToStr(이전조회표.Rows(kk).Item(jj))
                     End If
 
                     '------------------------------------------------
@@ -150,7 +150,7 @@ Partial Public Class Desk전자충전관리
             End If
         End If
 
-        ioa = False  '추가나 수정시 True됨.
+        is강제갱신 = False  '추가나 수정시 True됨.
 
         chk = False
         Dim jaChangeDataFlag As Boolean = False
@@ -160,24 +160,24 @@ Partial Public Class Desk전자충전관리
         Dim j_listNewCallNo_hour As New ArrayList
         Dim j_listBookChangeNo As New ArrayList
         ' Snapshot for the next load's comparison.
-        ioe = iof.Copy
+        이전조회표 = 조회표.Copy
 
 
         '버그로 인한 스크롤 막기 delete후에 행숫자 0으로 만들어준다.
-        If fpS.RowCount <> iof.DefaultView.Count Then
+        If fpS.RowCount <> 조회표.DefaultView.Count Then
             fpS.RowCount = 0
         End If
-        fpS.RowCount = iof.DefaultView.Count
+        fpS.RowCount = 조회표.DefaultView.Count
 
         Dim td_count As Integer
 
         ' First pass: only rows whose call_in_yn is N or D are written. inCount gives each written
         ' row the next grid index, starting from 0, and the second pass continues from where this
         ' one stops.
-        For k As Integer = 0 To iof.DefaultView.Count - 1
-            Dim row As DataRowView = iof.DefaultView(k)
+        For k As Integer = 0 To 조회표.DefaultView.Count - 1
+            Dim row As DataRowView = 조회표.DefaultView(k)
 
-            iom = row("XX22") 'C_No 시퀀스키
+            현재주문순번 = row("XX22") 'C_No 시퀀스키
             ior = util.NullToStr(row("XX02")) 'Pchartno
             ios = util.NullToStr(row("AA03")) 'callno
             ioy = util.NullToStr(row("AA05")) 'call_in_yn
@@ -187,7 +187,7 @@ Partial Public Class Desk전자충전관리
             iou = util.NullToStr(row("AA17")) '상태 acording
             ipf = util.NullToStr(row("CUSTNAME"))
             ipc = util.NullToStr(row("OutDate"))
-            ipd = util.NullToStr(row("XrayDate"))
+            수신문자원문 = util.NullToStr(row("XrayDate"))
             ioz = util.NullToStr(row("CUSTNO"))
             iow = util.NullToStr(row("AA03"))
             ipa = util.NullToStr(row("BK31"))
@@ -210,8 +210,8 @@ Partial Public Class Desk전자충전관리
                 If row("Acording") = "홍길동" Then
                     z1 = z1 + 1
                     chk = True
-                    For kk As Integer = 0 To iof.DefaultView.Count - 1
-                        Dim row2 As DataRowView = iof.DefaultView(kk)
+                    For kk As Integer = 0 To 조회표.DefaultView.Count - 1
+                        Dim row2 As DataRowView = 조회표.DefaultView(kk)
 
                         If ior = util.NullToStr(row2("Pm_Empid")) AndAlso _
                             util.NullToStr(row2("Acording")) <> "홍길동" AndAlso util.NullToStr(row2("Acording")) <> "" Then
@@ -250,10 +250,10 @@ Partial Public Class Desk전자충전관리
 
         ' Second pass: appends rows whose call_in_yn is neither Y nor D. Rows marked Y are written
         ' by neither pass.
-        For kk As Integer = 0 To iof.DefaultView.Count - 1
+        For kk As Integer = 0 To 조회표.DefaultView.Count - 1
 
-            Dim row As DataRowView = iof.DefaultView(kk)
-            iom = row("XX22") 'C_No 시퀀스키
+            Dim row As DataRowView = 조회표.DefaultView(kk)
+            현재주문순번 = row("XX22") 'C_No 시퀀스키
             ior = util.NullToStr(row("XX02")) 'Pchartno
             ios = util.NullToStr(row("AA03")) 'callno
             ioy = util.NullToStr(row("AA05")) 'call_in_yn
@@ -266,7 +266,7 @@ Partial Public Class Desk전자충전관리
 
             ipf = util.NullToStr(row("CUSTNAME"))
             ipc = util.NullToStr(row("OutDate"))
-            ipd = util.NullToStr(row("XrayDate"))
+            수신문자원문 = util.NullToStr(row("XrayDate"))
             ioz = util.NullToStr(row("CUSTNO"))
             iow = util.NullToStr(row("AA03"))
             ipa = util.NullToStr(row("BK31"))
@@ -294,7 +294,7 @@ Partial Public Class Desk전자충전관리
 
         With Me
             ' The title shows z1, then the grid row count over the number of loaded rows.
-            .Text = "전체 건수:" & z1 & "   조회된 건수:" & fpS.RowCount & "/" & iof.Rows.Count & ""
+            .Text = "전체 건수:" & z1 & "   조회된 건수:" & fpS.RowCount & "/" & 조회표.Rows.Count & ""
         End With
 
         ' Runs only after a full rebuild.

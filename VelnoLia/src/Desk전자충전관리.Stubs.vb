@@ -5,7 +5,7 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Font of the rows marked OrangeRed (set only in that branch of the row colouring).
     ''' </summary>
-    Private iol As Font
+    Private 강조행폰트 As Font
 
     ''' <summary>
     ''' Steps whose bodies are not in the sources: the query set-up, the account-row pick, the end of a

@@ -27,7 +27,7 @@ Partial Public Class Desk전자충전관리
     '선택행의 입금,충전요약 설정
     Private Sub F입금충전요약(ByVal a As Integer, ByVal b As Integer)
         ' Rows 0 to 10 of fpAIS are filled for row a of fpS in a fixed order: reset the buttons,
-        ' cut each field out of iow, compare it with the deposit held in ipm, look the customer up
+        ' cut each field out of iow, compare it with the deposit held in 현재주문, look the customer up
         ' on the host service and then the local database, and finally set the buttons; every Exit
         ' Sub on that path leaves the charge, invoice and slip buttons disabled as they are reset
         ' below.
@@ -147,14 +147,14 @@ Partial Public Class Desk전자충전관리
         ipq.Add(i2)
 
         ' The deposit amount cell is shown and made editable only when a deposit date exists.
-        If ipm.입금일자 <> "" Then
-            fpAIS.Cells(3, 2).Text = util.TRA(ipm.입금액, eb(863516), eb(863550), -1, -1).Trim
+        If 현재주문.입금일자 <> "" Then
+            fpAIS.Cells(3, 2).Text = util.TRA(현재주문.입금액, eb(863516), eb(863550), -1, -1).Trim
             fpAIS.Cells(3, 2).Locked = False
             fpAIS.Cells(3, 2).BackColor = Color.PaleTurquoise
         End If
         ' The label turns red when the parsed amount differs from the deposit or no deposit amount
         ' is recorded, for example 55000 in the order against 50000 deposited.
-        If ix <> ipm.입금액 Or ipm.입금액 = 0 Then
+        If ix <> 현재주문.입금액 Or 현재주문.입금액 = 0 Then
             fpAIS.Cells(3, 0).BackColor = Color.OrangeRed
             fpAIS.Cells(3, 0).ForeColor = Color.White
         End If
@@ -187,8 +187,8 @@ Partial Public Class Desk전자충전관리
         ms = util.STRT(util.vbCr제거([me](0)), eb(863734), eb(863740))
         fpAIS.Cells(7, 1).Text = ms
         write거래처정보(fpAIS.Cells(7, 1).Text, eb(863746))
-        If ipm.입금일자.Trim <> "" Then
-            fpAIS.Cells(7, 2).Text = ipm.입금일자4자리DOT
+        If 현재주문.입금일자.Trim <> "" Then
+            fpAIS.Cells(7, 2).Text = 현재주문.입금일자4자리DOT
         End If
         ' The order's date text is compared with the first ten characters of the formatted deposit
         ' date; a missing deposit date flags the row as well.
@@ -205,8 +205,8 @@ Partial Public Class Desk전자충전관리
         write거래처정보(fpAIS.Cells(8, 1).Text, eb(863790))
 
 
-        If ipm.예금주.Trim <> "" Then
-            fpAIS.Cells(8, 2).Text = ipm.예금주
+        If 현재주문.예금주.Trim <> "" Then
+            fpAIS.Cells(8, 2).Text = 현재주문.예금주
         End If
 
         ' The depositor name must match the order's text exactly, and an empty name also flags the
@@ -266,12 +266,12 @@ Partial Public Class Desk전자충전관리
             i3 = Convert.ToInt32(util.NullToNum(dr(eb(864574))))
             iu = Convert.ToInt32(util.NullToNum(dr(eb(864596))))
             jt = iu - i3
-            ipm.고객코드 = Convert.ToInt32(util.NullToNum(dr(eb(864616))))
+            현재주문.고객코드 = Convert.ToInt32(util.NullToNum(dr(eb(864616))))
             ' Both customer code fields get the host's value, which keys the local query below.
-            ipm.V고객코드 = ipm.고객코드
-            fpAIS.Cells(0, 2).Text = ipm.고객코드
+            현재주문.V고객코드 = 현재주문.고객코드
+            fpAIS.Cells(0, 2).Text = 현재주문.고객코드
             fpAIS.Cells(0, 2).ForeColor = Color.Blue
-            write거래처정보(ipm.V고객코드, eb(864628))
+            write거래처정보(현재주문.V고객코드, eb(864628))
             dr = Nothing
 
         Else
@@ -281,14 +281,14 @@ Partial Public Class Desk전자충전관리
 
         '--------------------------------------------------------------
         Dim conn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
-        iv = eb(864672) & ipm.고객코드
+        iv = eb(864672) & 현재주문.고객코드
         ' Fill opens and closes conn by itself, and only the first returned row is used.
         Dim Reader As New System.Data.OleDb.OleDbDataAdapter(iv, conn)
         ds = New DataTable
         Reader.Fill(ds)
 
         If ds.Rows.Count = 0 Then
-            MsgBox(eb(864738) & ipm.고객코드 & eb(864784) & ifu & eb(864792) & ima)
+            MsgBox(eb(864738) & 현재주문.고객코드 & eb(864784) & ifu & eb(864792) & ima)
             Exit Sub
 
         End If
@@ -301,32 +301,32 @@ Partial Public Class Desk전자충전관리
         ' A match of jw against any of the three values shows a critical message, but the method
         ' still goes on to fill the count rows.
         If util.drAT존재(jw, eb(864890), eb(864902), eb(864914)) Then
-            MsgBox(eb(864922) & ipm.고객코드 & eb(864962) & ifu & eb(864970) & ima & eb(864976) & eb(864984) & eb(864992) & dr1(eb(865012)) & eb(865024) & dr1(eb(865032)) & eb(865046), vbCritical, eb(865114))
+            MsgBox(eb(864922) & 현재주문.고객코드 & eb(864962) & ifu & eb(864970) & ima & eb(864976) & eb(864984) & eb(864992) & dr1(eb(865012)) & eb(865024) & dr1(eb(865032)) & eb(865046), vbCritical, eb(865114))
         End If
         dr1 = Nothing
         ' The host count is taken only while 충전기존 is still zero, so a count already on the order
         ' survives repeated selections; 40 plus iy 3 shows 43 in red in row 10.
-        If ipm.충전기존 = 0 Then
-            ipm.충전기존 = iu
+        If 현재주문.충전기존 = 0 Then
+            현재주문.충전기존 = iu
         End If
-        Dim iq As Integer = ipm.충전기존 + iy
+        Dim iq As Integer = 현재주문.충전기존 + iy
 
         fpAIS.Cells(9, 0).Text = eb(865130)
         fpAIS.Cells(9, 1).Text = jt
         fpAIS.Cells(9, 2).Text = iu
         write거래처정보(jt, eb(865144))
         fpAIS.Cells(10, 0).Text = eb(865156)
-        fpAIS.Cells(10, 1).Text = ipm.충전기존
+        fpAIS.Cells(10, 1).Text = 현재주문.충전기존
         fpAIS.Cells(10, 2).Text = iq
         fpAIS.Cells(10, 2).ForeColor = Color.Red
-        write거래처정보(ipm.충전기존, eb(865170))
+        write거래처정보(현재주문.충전기존, eb(865170))
         write거래처정보(iq, eb(865182))
         ' Excluded orders, or orders whose six-character prefix matches, return here before F충전버튼상태
         ' runs, with deposit selection and charge both disabled.
-        If ipm.is처리제외여부 Or util.drLEFT(iow, 6) = eb(865194) Then
+        If 현재주문.is처리제외여부 Or util.drLEFT(iow, 6) = eb(865194) Then
             bt입금선택.Enabled = False
             Exit Sub
-        ElseIf ipm.is입금여부 = True Then
+        ElseIf 현재주문.is입금여부 = True Then
             lb안내.Text = eb(865210)
             lb안내.ForeColor = Color.Blue
             bt입금확인.BackColor = SystemColors.Control

@@ -4,7 +4,7 @@ Partial Public Class Desk전자충전관리
 
     ''' <summary>
     ''' Issues the deposit tax invoice and returns True once the invoice rows are committed. On
-    ''' False, ipw holds the message for the caller. On True, ipm.SEQ holds the new invoice number.
+    ''' False, ipw holds the message for the caller. On True, 현재주문.SEQ holds the new invoice number.
     ''' </summary>
     Private Function F입금계산서발행() As Boolean
         ' These are the search terms for the remark check further down. All four entries hold the
@@ -15,7 +15,7 @@ Partial Public Class Desk전자충전관리
         Dim 공급자KEY As String = read거래처정보(고유값).Trim
         ' This precondition is checked before any connection is opened. A blank buyer key or a
         ' blank deposit date stops the method with a setup message in ipw.
-        If 공급자KEY = "" Or ipm.입금일자 = "" Then
+        If 공급자KEY = "" Or 현재주문.입금일자 = "" Then
             ipw = "※오류" & vbCrLf & "세금계산서 항목에서 '공급자값 설정' 버튼을 클릭하여 공급자 정보 설정 작업을 먼저 진행후 다시 실행하시기 바랍니다."
 
             Return False
@@ -200,7 +200,7 @@ Partial Public Class Desk전자충전관리
         커맨드.Parameters("@비고").Value = ""
         ' The dotted form is kept for the log summary. The parameter gets the same date with its
         ' dots removed.
-        Dim 입금일자 As String = ipm.입금일자4자리DOT
+        Dim 입금일자 As String = 현재주문.입금일자4자리DOT
         커맨드.Parameters("@입금일자").Value = STRT(입금일자, ".", "")
         커맨드.Parameters("@작성일자").Value = Format(Now, "yyyyMMdd")
         커맨드.Parameters("@당초공급대가").Value = ipr + ips
@@ -264,7 +264,7 @@ Partial Public Class Desk전자충전관리
 
             커맨드.Parameters("@전표번호").Value = iCNT
             커맨드.Parameters("@행번호").Value = 행번호
-            거래일자 = STRT(ipm.입금일자4자리DOT, ".", "")
+            거래일자 = STRT(현재주문.입금일자4자리DOT, ".", "")
             커맨드.Parameters("@일자").Value = 거래일자
 
             커맨드.Parameters("@적요코드").Value = drLEFT(ipn(0) & "외 ", 90)
@@ -304,7 +304,7 @@ Partial Public Class Desk전자충전관리
         ' The approval flag is updated on the main connection, outside the tax transaction. By
         ' this point the invoice is already committed and is not undone if this step fails.
         Try
-            비씨커맨드.CommandText = "UPDATE 일계_월계_전자 SET 전자결재='완료' WHERE 전표번호=" & CStr(iCNT) & " AND 행번호=" & CStr(ipm.VAT)
+            비씨커맨드.CommandText = "UPDATE 일계_월계_전자 SET 전자결재='완료' WHERE 전표번호=" & CStr(iCNT) & " AND 행번호=" & CStr(현재주문.VAT)
             비씨커맨드.ExecuteNonQuery()
         Catch ex As Exception
             ' The failure is captured rather than rethrown, so the method goes on to alert, log
@@ -323,19 +323,19 @@ Partial Public Class Desk전자충전관리
 
             util.F메신저처리("전자결재 오류 : " & m_ExtMsg & vbCrLf & " 거래처 : " & s거래처, GB.팀장100, "전자결재 오류", "", "", "", False, False, False, -1, False, "", "", "")
 
-            MainUt.F작업로그기록(비씨커넥션, m_ExtMsg & vbCrLf & " 거래처 : " & s거래처, "세금계산서 : " & CStr(iCNT) & vbCrLf & "부가세 : " & CStr(iom), False, "", 0, "WEHAGO전자결재")
+            MainUt.F작업로그기록(비씨커넥션, m_ExtMsg & vbCrLf & " 거래처 : " & s거래처, "세금계산서 : " & CStr(iCNT) & vbCrLf & "부가세 : " & CStr(현재주문순번), False, "", 0, "WEHAGO전자결재")
         Else
-            MainUt.F작업로그기록(비씨커넥션, s거래처, "세금계산서 : " & CStr(iCNT) & vbCrLf & "부가세 : " & CStr(ipm.VAT), False, "", 0, "WEHAGO전자결재")
+            MainUt.F작업로그기록(비씨커넥션, s거래처, "세금계산서 : " & CStr(iCNT) & vbCrLf & "부가세 : " & CStr(현재주문.VAT), False, "", 0, "WEHAGO전자결재")
         End If
         비씨커넥션.Close()
 
-        ' Storing the number in ipm lets the caller read which invoice was created.
-        ipm.SEQ = iCNT
+        ' Storing the number in 현재주문 lets the caller read which invoice was created.
+        현재주문.SEQ = iCNT
 
-        ipw = "전자 세금계산서 처리가 완료 되었습니다. " & ipm.입금일자4자리DOT & " " & CStr(ipm.SEQ)
+        ipw = "전자 세금계산서 처리가 완료 되었습니다. " & 현재주문.입금일자4자리DOT & " " & CStr(현재주문.SEQ)
 
         ' F최근번호저장 is given the form name and the new invoice number.
-        F최근번호저장("Desk.전자충전관리", CStr(ipm.SEQ), True)
+        F최근번호저장("Desk.전자충전관리", CStr(현재주문.SEQ), True)
         ' True is returned even when the approval update failed, because the invoice itself was
         ' committed.
         Return True
