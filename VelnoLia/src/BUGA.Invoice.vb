@@ -13,11 +13,11 @@ Partial Public Class BUGA
     ''' Lower bound of the swrite range; it is passed through YEAR4 before being placed in the query
     ''' text.
     ''' </summary>
-    Private bec As String
+    Private 발행시작일 As String
     ''' <summary>
     ''' Upper bound of the same range; BETWEEN includes both ends.
     ''' </summary>
-    Private bed As String
+    Private 발행끝일 As String
 
     ''' <summary>
     ''' Fills the grid of form a with one row per joined master and detail row, keeps running sums,
@@ -62,7 +62,7 @@ Partial Public Class BUGA
                 "d16,d26,d36,d46,d56" & _
                 " FROM KBL_전자계산서M M INNER JOIN KBL_전자계산서D ON (M.iorder=KBL_전자계산서D.iorder) " & _
                 " where M.sendyn='Y' and M.num1='S' " & _
-                " AND M.swrite BETWEEN '" & YEAR4(bec) & "' AND '" & YEAR4(bed) & "' " & _
+                " AND M.swrite BETWEEN '" & YEAR4(발행시작일) & "' AND '" & YEAR4(발행끝일) & "' " & _
                 config.x전자계산서무효SQL & " "
 
             ' If the fill fails, the cursor is reset, the message is shown, and the method returns

@@ -45,7 +45,7 @@ Partial Public Class BackupSQL
     ''' Set to True only when the partial-backup dialog is accepted; aat through aax then hold that
     ''' dialog's choices.
     ''' </summary>
-    Private aas As Boolean
+    Private is부분백업 As Boolean
     Private aat As Boolean
     Private aau As Boolean
     Private aav As Boolean
@@ -78,7 +78,7 @@ Partial Public Class BackupSQL
         CdZipNET1.Dispose()
         ' When no partial backup was chosen, closing closes the OLE DB connection and calls
         ' F에러리포트, which logs and deletes the file at aah.
-        If aas = False Then
+        If is부분백업 = False Then
             Try
                 If aam IsNot Nothing AndAlso aam.State = ConnectionState.Open Then aam.Close()
             Catch ex As Exception
@@ -235,12 +235,12 @@ Partial Public Class BackupSQL
 
     Private Sub bt백업_Click(ByVal 보낸이 As Object, ByVal 인수 As EventArgs) Handles bt백업.Click
 
-        aas = False
+        is부분백업 = False
         ' Only a fixed code typed into the conditional-backup box opens the partial-backup dialog.
         If tb조건부백업암호.Text.ToUpper = "1221" Then
             Dim p As New BackUp일부
             If p.ShowDialog = DialogResult.OK Then
-                aas = True : aat = p.ck거래처.Checked : aau = p.ck품목.Checked : aav = p.ck사원.Checked : aaw = p.ck명함.Checked : aax = p.ckID및권한설정.Checked
+                is부분백업 = True : aat = p.ck거래처.Checked : aau = p.ck품목.Checked : aav = p.ck사원.Checked : aaw = p.ck명함.Checked : aax = p.ckID및권한설정.Checked
             End If
         End If
 

@@ -36,9 +36,9 @@ Partial Public Class BackupSQL
     Private Sub tmBar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmBar.Tick
         ' Share of tables finished: with 3 of 8 tables done the value passed to util.TRA is 37.5.
         lb퍼센트.Text = util.TRA(CDec(pBar.Value / pBar.Maximum * 100), "#,##0.0%")
-        ' The worker resets pbarSUB.Maximum per table, so aad can briefly exceed it; setting Value
+        ' The worker resets pbarSUB.Maximum per table, so 처리행수 can briefly exceed it; setting Value
         ' above Maximum would throw.
-        If pbarSUB.Maximum >= aad Then pbarSUB.Value = aad
+        If pbarSUB.Maximum >= 처리행수 Then pbarSUB.Value = 처리행수
     End Sub
 
     ' ====== 마우스 메인백업 (실행) ================================================
@@ -93,7 +93,7 @@ Partial Public Class BackupSQL
         dt전체 = DBUtil.F전체테이블(cn)
         cn.Close()
 
-        aab = New System.Collections.ArrayList
+        재생성테이블목록 = New System.Collections.ArrayList
 
         ' Column 2 of each table row is the name. A four-character name starting with 단가 maps to
         ' 단가년월 and a five-character one to 단가년월01. A four-character 마감 name maps to 마감년월. Names
@@ -125,7 +125,7 @@ Partial Public Class BackupSQL
                 S2 = "온라인기본정보"
             End If
 
-            If S2 <> "" Then aab.Add(New String() {S, S2})
+            If S2 <> "" Then 재생성테이블목록.Add(New String() {S, S2})
 
         Next
 
@@ -172,11 +172,11 @@ Partial Public Class BackupSQL
 
         Dim 순서리스트 As New System.Collections.ArrayList   'bigint 순서변환용
 
-        For ii = 0 To aab.Count - 1
-            Me.Invoke(New System.Action(Of String)(AddressOf F테이블표시), CStr(aab(ii)(0)))
+        For ii = 0 To 재생성테이블목록.Count - 1
+            Me.Invoke(New System.Action(Of String)(AddressOf F테이블표시), CStr(재생성테이블목록(ii)(0)))
 
-            TB = aab(ii)(0)
-            DBF = aab(ii)(1)
+            TB = 재생성테이블목록(ii)(0)
+            DBF = 재생성테이블목록(ii)(1)
 
             ' Each source table is read fully into memory before inserting; a read failure ends
             ' the application through End.
@@ -267,7 +267,7 @@ Partial Public Class BackupSQL
                 End Try
                 ' Published after every row, even a failed one, so the sub bar always reaches the
                 ' row count.
-                aad = i + 1
+                처리행수 = i + 1
             Next
 
             If F_Exist Then
@@ -296,7 +296,7 @@ Partial Public Class BackupSQL
             config.ini.F공통처리초기화읽기("", True)
             Initial.LoadCfg(True)
             Dim s_전자계산서복원 As New frm자료초기화
-            s_전자계산서복원.F전자계산서자료복원(util.DTOC4(aao.LastWriteTime, False), util.DTOC4(Now, False))
+            s_전자계산서복원.F전자계산서자료복원(util.DTOC4(백업파일정보.LastWriteTime, False), util.DTOC4(Now, False))
 
         End If
 
@@ -318,7 +318,7 @@ Partial Public Class BackupSQL
     Private Sub F진행초기화()
         lb테이블.Text = ""
         lb퍼센트.Text = ""
-        pBar.Maximum = aab.Count
+        pBar.Maximum = 재생성테이블목록.Count
         pBar.Value = 0
         pbarSUB.Value = 0
     End Sub

@@ -7,7 +7,7 @@ Partial Public Class BackupSQL
     ''' Count of rows handled so far in the current table, set after every row, whether its insert
     ''' succeeded or failed.
     ''' </summary>
-    Private aad As Integer
+    Private 처리행수 As Integer
 
     Private Sub 테이블CreateInsert()
         lb테이블.Text = ""
@@ -63,7 +63,7 @@ Partial Public Class BackupSQL
                 cmdINSERT.Parameters(j).ParameterName = cmdINSERT.Parameters(j).ParameterName.Trim().ToUpper
             Next
 
-            If aas Then '전체백업
+            If is부분백업 Then '전체백업
                 ' Every table starts with a full SELECT, so a branch below only matters when it
                 ' swaps in a WHERE clause: OCSCUSTOMER__POINT without aax, and OCSCUSTOMER and
                 ' OCSCUSTOMER__NUMBER without aau.
@@ -146,7 +146,7 @@ Partial Public Class BackupSQL
 
                 ' Checks the target name, not the source name. It runs after the copy loop, so the
                 ' copied memorykey is always replaced by 0 for these tables.
-                If aas AndAlso (
+                If is부분백업 AndAlso (
                     TNAME = "OCSCUSTOMER__POINT" Or
                     TNAME = "OMRREPORTPIC" Or
                     TNAME = "OCSCUSTOMER" Or
@@ -165,7 +165,7 @@ Partial Public Class BackupSQL
                     util.F에러리포트("명칭: DBNEW > " & tname_SELECT & vbCrLf & "순번: " & j & vbCrLf & "오류키워드:" & EX.Message & vbCrLf & "sql:" & cmdINSERT.CommandText, "", False)
                 End Try
 
-                aad = j + 1
+                처리행수 = j + 1
             Next
 
             pBar.Value = i + 1
@@ -196,7 +196,7 @@ Partial Public Class BackupSQL
         lb테이블.Text = "DBNEW 백업파일이 생성되었습니다"
         ' A full backup confirms the result and opens the folder only if the checkbox is ticked;
         ' any other backup always opens the backup folder.
-        If aas Then
+        If is부분백업 Then
             MsgBox("DBNEW 백업이완료되었습니다", MsgBoxStyle.OkOnly)
             If ck백업후저장폴더열기.Checked Then Process.Start(conS_폴더, XDIR임시MDB)
         Else

@@ -6,16 +6,16 @@ Imports FarPoint.Win.Spread
 Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Each item in aaa and aab is indexed as (0) table name and (1) caption, and each item yields
+    ''' Each item in aaa and 재생성테이블목록 is indexed as (0) table name and (1) caption, and each item yields
     ''' one CREATE statement in the matching rebuild method.
     ''' </summary>
-    Private aab As ArrayList
+    Private 재생성테이블목록 As ArrayList
     Private aae As Boolean
     ''' <summary>
     ''' Set by F압축풀기 to the backup zip so that its write time and size can be shown in the
     ''' confirmation prompt.
     ''' </summary>
-    Private aao As IO.FileInfo
+    Private 백업파일정보 As IO.FileInfo
 
 
 
@@ -82,12 +82,12 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             Return False
         End If
 
-        aao = New System.IO.FileInfo(CdUnZipNET1.ZIPFile)
+        백업파일정보 = New System.IO.FileInfo(CdUnZipNET1.ZIPFile)
 
         Dim strMsg As String
         ' The prompt text combines the zip's last write time with its size formatted with
         ' thousands separators through TRA.
-        strMsg = aao.LastWriteTime.ToString & " 파일명 : [" & TRA(aao.Length, "#,###").Trim & "Byte]"
+        strMsg = 백업파일정보.LastWriteTime.ToString & " 파일명 : [" & TRA(백업파일정보.Length, "#,###").Trim & "Byte]"
 
 
         If MsgBox("2수정이 필요합니다. 선택한 백업파일 [" & strMsg & "2수정이 필요합니다. 을 원복하시겠습니까?", MsgBoxStyle.YesNo, "2수정이 필요합니다. 원복작업") = MsgBoxResult.No Then
@@ -301,7 +301,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
         End Try
     End Sub
     ''' <summary>
-    ''' Runs the same drop-then-create sequence on zv using the items in aab, and passes False to
+    ''' Runs the same drop-then-create sequence on zv using the items in 재생성테이블목록, and passes False to
     ''' DBCreate1. The connection is local to this method rather than kept in aam.
     ''' </summary>
     Private Sub xDB바로생성을위한테이블생성()
@@ -329,9 +329,9 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
 
         Dim ta As String
         Dim tb As String
-        For i As Integer = 0 To aab.Count - 1
-            ta = aab(i)(0)      'tablename
-            tb = aab(i)(1)     'tablecaption
+        For i As Integer = 0 To 재생성테이블목록.Count - 1
+            ta = 재생성테이블목록(i)(0)      'tablename
+            tb = 재생성테이블목록(i)(1)     'tablecaption
             zx = DBCreate.DBCreate1(tb, False)
             zx = STRT(zx, "테이블생성>>테이블3" & tb, "테이블생성>>테이블3" & ta)
             zx = STRT(zx, "", "")

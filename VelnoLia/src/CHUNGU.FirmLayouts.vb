@@ -12,36 +12,36 @@ Partial Public Class CHUNGU
   ''' Warehouse table filled in mode 2. byp views its current rows sorted by name, and the fill step
   ''' resolves warehouse keys through that view.
   ''' </summary>
-  Private byn As DataTable
+  Private 창고표 As DataTable
   Private byp As DataView
   ''' <summary>
   ''' Subtracted in the 총합계 and 총금액 formula, and printed as 당월매출.
   ''' </summary>
-  Private byx As Decimal
+  Private 당월매출액 As Decimal
   Private byy As Decimal
   Private bzo As String
   Private bzp As String
   Private bzv As String
   ''' <summary>
-  ''' Printed as 전월미수 and added first in the total. For example, bzw 100, byv 50, byw 5 and byx 30
+  ''' Printed as 전월미수 and added first in the total. For example, 전월미수액 100, byv 50, byw 5 and 당월매출액 30
   ''' give 100 + 50 + 5 − 30 = 125.
   ''' </summary>
-  Private bzw As Decimal
+  Private 전월미수액 As Decimal
   ''' <summary>
   ''' Detail entries indexed (0) to (3). Entry (0) holds a code: util.SUBS(…, 4, 5) gives the
   ''' printed label, and the part from position 9 onward gives the warehouse key. Entries (1) to (3)
   ''' are amounts.
   ''' </summary>
-  Private bzx As ArrayList
+  Private 상세목록 As ArrayList
   ''' <summary>
   ''' Note entries: (0) is the text, (1) is a kind where 5 means a payment, and (2) is an amount.
   ''' </summary>
-  Private bzy As ArrayList
+  Private 비고목록 As ArrayList
   ''' <summary>
   ''' Number of 출고 rows whose 출고번호 matches the customer's col51 value. A value above zero switches
   ''' on the unpaid-balance texts.
   ''' </summary>
-  Private caa As Integer
+  Private 출고일치수 As Integer
 
   Private Sub ccd()
     MsgBox("출고 정보 수정.")
@@ -49,7 +49,7 @@ Partial Public Class CHUNGU
   ''' <summary>
   ''' Runs in three modes. Mode 1 loads settings and puts the template into the preview. Mode 2
   ''' loads counts and warehouses. Any other value fills the preview sheet. The fill step reads
-  ''' cbe.fp.Sheets(0), byp and caa, so modes 1 and 2 must run before it.
+  ''' 인쇄창.fp.Sheets(0), byp and 출고일치수, so modes 1 and 2 must run before it.
   ''' </summary>
   Public Sub F태성바인텍(n초기화 As Integer)
     Dim a, b As Integer
@@ -65,27 +65,27 @@ Partial Public Class CHUNGU
         img = Image.FromFile(System.Windows.Forms.Application.StartupPath & "\태성상단.bmp")
         Me.Fp태성S.Cells(3, 3).Value = img
       End If
-      ' Every later step edits cbe.fp.Sheets(0). That is this added sheet only if the preview held
+      ' Every later step edits 인쇄창.fp.Sheets(0). That is this added sheet only if the preview held
       ' no sheet before.
-      cbe.fp.Sheets.Add(fpUTIL.fpClone(Me.Fp태성S))
-      cbe.Text = "출력미리보기&P"
-      cbe.Title = "출력 미리보기 R/V"
-      cbe.is공급자인쇄 = False
-      cbe.is헤더 = False
+      인쇄창.fp.Sheets.Add(fpUTIL.fpClone(Me.Fp태성S))
+      인쇄창.Text = "출력미리보기&P"
+      인쇄창.Title = "출력 미리보기 R/V"
+      인쇄창.is공급자인쇄 = False
+      인쇄창.is헤더 = False
     ElseIf n초기화 = 2 Then
       Dim pid As String = DBUtil.GuraeRead("col51", mCust, False, False)
       byl = byj.CreateCommand
       byl.CommandText = "select count(*) from 출고 where 출고번호=?"
       ' A missing customer value is bound as an empty string instead of Nothing.
       byl.Parameters.AddWithValue("?", If(pid, ""))
-      ' NullToNum turns a null scalar into a number before the conversion, so caa is set even when
+      ' NullToNum turns a null scalar into a number before the conversion, so 출고일치수 is set even when
       ' the query returns nothing.
-      caa = Convert.ToInt32(util.NullToNum(byl.ExecuteScalar))
+      출고일치수 = Convert.ToInt32(util.NullToNum(byl.ExecuteScalar))
       byk = New OleDb.OleDbDataAdapter("select * from 창고 ", Me.byj)
 
-      byn = New DataTable
-      byk.Fill(byn)
-      byp = New DataView(byn)
+      창고표 = New DataTable
+      byk.Fill(창고표)
+      byp = New DataView(창고표)
       byp.RowStateFilter = DataViewRowState.CurrentRows
       byp.Sort = "name"
       Return
@@ -93,7 +93,7 @@ Partial Public Class CHUNGU
       Dim rowcount, limitrow As Integer
       rowcount = 16
       limitrow = 20
-      Dim sh As FarPoint.Win.Spread.SheetView = cbe.fp.Sheets(0)
+      Dim sh As FarPoint.Win.Spread.SheetView = 인쇄창.fp.Sheets(0)
       ' Cell (2,3) keeps its template content only for company number 12. For every other company
       ' it is blanked.
       If config.svCOMPNO <> "12" Then
@@ -105,7 +105,7 @@ Partial Public Class CHUNGU
       sh.Cells(3, 0).Text = "상 호 : " & lb거래처.Text & "                  "
       sh.Cells(7, 1).Text = util.TRG(byv + byw, config.xxPICGUM, "") & ""
 
-      If caa > 0 Then
+      If 출고일치수 > 0 Then
         ' The same mCust value is passed as the key to every SaRead call in this branch.
         sh.Cells(8, 3).Text = "○ 당월미수 : " + DBUtil.SaRead("var51", mCust, False) + (vbCrLf & "○ ") + DBUtil.SaRead("col51", mCust, False)
 
@@ -123,8 +123,8 @@ Partial Public Class CHUNGU
 
       ' With the checkbox on, the summary line uses the same formula as the 총합계 row in F대용라벨.
       If ck선택사항.Checked Then
-        sh.Cells(11, 0).Text = "합계 : " & util.TRG(bzw, config.xxPICGUM, "") & "        전회계금액 : " & util.TRG(byv + byw, config.xxPICGUM, "") & "        " & _
-                                          "총금액 : " & util.TRG(bzw + byv + byw - byx, config.xxPICGUM, "")
+        sh.Cells(11, 0).Text = "합계 : " & util.TRG(전월미수액, config.xxPICGUM, "") & "        전회계금액 : " & util.TRG(byv + byw, config.xxPICGUM, "") & "        " & _
+                                          "총금액 : " & util.TRG(전월미수액 + byv + byw - 당월매출액, config.xxPICGUM, "")
 
       Else
         sh.Cells(11, 0).Text = ""
@@ -134,14 +134,14 @@ Partial Public Class CHUNGU
       sh.Cells(18, 0).Text = "안녕하십니까. " & lb거래처.Text
       sh.Cells(18, 2).Text = "상기와 같이 발주를 드립니다."
       ' Detail rows are inserted at row 10, which pushes the template's lower rows down by
-      ' bzx.Count. rowcount follows that shift: with 3 entries it goes from 16 to 19.
-      If bzx.Count > 0 Then
-        sh.AddRows(10, bzx.Count)
-        rowcount += bzx.Count
+      ' 상세목록.Count. rowcount follows that shift: with 3 entries it goes from 16 to 19.
+      If 상세목록.Count > 0 Then
+        sh.AddRows(10, 상세목록.Count)
+        rowcount += 상세목록.Count
       End If
-      For a = 0 To bzx.Count - 1
-        sh.Cells(10 + a, 0).Text = util.SUBS(bzx(a)(0), 4, 5)
-        Dim pid As Int32 = CInt(util.drVAL(util.SUBS(bzx(a)(0), 9, 10000000), True))
+      For a = 0 To 상세목록.Count - 1
+        sh.Cells(10 + a, 0).Text = util.SUBS(상세목록(a)(0), 4, 5)
+        Dim pid As Int32 = CInt(util.drVAL(util.SUBS(상세목록(a)(0), 9, 10000000), True))
         ' byp is sorted by name, so Find compares the key against that column. When there is no
         ' match, the row shows "??" instead of a name.
         b = byp.Find(pid)
@@ -150,9 +150,9 @@ Partial Public Class CHUNGU
         Else
           sh.Cells(10 + a, 1).Text = "??"
         End If
-        sh.Cells(10 + a, 2).Text = util.TRA(bzx(a)(1), config.xxPICGUM, "", -1, -1)
-        sh.Cells(10 + a, 3).Text = util.TRA(bzx(a)(2), config.xxPICGUM, "", -1, -1)
-        sh.Cells(10 + a, 4).Text = util.TRA(bzx(a)(3), config.xxPICGUM, "", -1, -1)
+        sh.Cells(10 + a, 2).Text = util.TRA(상세목록(a)(1), config.xxPICGUM, "", -1, -1)
+        sh.Cells(10 + a, 3).Text = util.TRA(상세목록(a)(2), config.xxPICGUM, "", -1, -1)
+        sh.Cells(10 + a, 4).Text = util.TRA(상세목록(a)(3), config.xxPICGUM, "", -1, -1)
         sh.Cells(10 + a, 0, 10 + a, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         sh.Cells(10 + a, 2, 10 + a, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       Next
@@ -160,8 +160,8 @@ Partial Public Class CHUNGU
       ' Borders run from row 9 to one row past the detail block. Every column from 1 onward gets
       ' right and bottom edges, and column 0 also gets a left edge, which closes the block on the
       ' left.
-      sh.Cells(9, 1, 10 + bzx.Count + 1, sh.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 1, False, False, True, True)
-      sh.Cells(9, 0, 10 + bzx.Count + 1, 0).Border = New FarPoint.Win.LineBorder(Color.Black, 1, True, False, True, True)
+      sh.Cells(9, 1, 10 + 상세목록.Count + 1, sh.ColumnCount - 1).Border = New FarPoint.Win.LineBorder(Color.Black, 1, False, False, True, True)
+      sh.Cells(9, 0, 10 + 상세목록.Count + 1, 0).Border = New FarPoint.Win.LineBorder(Color.Black, 1, True, False, True, True)
 
       '=================================================================================
       '다음페이지 강제개행
@@ -174,31 +174,31 @@ Partial Public Class CHUNGU
     End If
   End Sub
   ''' <summary>
-  ''' With the flag set, the method only appends three summary rows at the columns that cbe.pos
+  ''' With the flag set, the method only appends three summary rows at the columns that 인쇄창.pos
   ''' finds by header name, then returns. Otherwise it sorts the body, appends summary and balance
   ''' rows at fixed columns, and lists notes beside the balances.
   ''' </summary>
   Public Sub F대용라벨(is공급가청구액표시 As Boolean)
     Dim a, b, c, d As Integer
-    Dim sh As FarPoint.Win.Spread.SheetView = cbe.fp.Sheets(0)
+    Dim sh As FarPoint.Win.Spread.SheetView = 인쇄창.fp.Sheets(0)
     If is공급가청구액표시 Then
       sh.RowCount += 1
       c = sh.RowCount - 1
-      sh.Cells(c, cbe.pos("품명", True)).Text = "공급가액"
-      sh.Cells(c, cbe.pos("단가", True)).Text = util.TRG(byy, config.xxPICEA, "")
-      sh.Cells(c, cbe.pos("수량", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-      sh.Cells(c, cbe.pos("금액", True)).Text = util.TRG(byv, config.xxPICGUM, "")
-      sh.Cells(c, cbe.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+      sh.Cells(c, 인쇄창.pos("품명", True)).Text = "공급가액"
+      sh.Cells(c, 인쇄창.pos("단가", True)).Text = util.TRG(byy, config.xxPICEA, "")
+      sh.Cells(c, 인쇄창.pos("수량", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(byv, config.xxPICGUM, "")
+      sh.Cells(c, 인쇄창.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       sh.RowCount += 1
       c = sh.RowCount - 1
-      sh.Cells(c, cbe.pos("품명", True)).Text = "부대세"
-      sh.Cells(c, cbe.pos("금액", True)).Text = util.TRG(byw, config.xxPICGUM, "")
-      sh.Cells(c, cbe.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+      sh.Cells(c, 인쇄창.pos("품명", True)).Text = "부대세"
+      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(byw, config.xxPICGUM, "")
+      sh.Cells(c, 인쇄창.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       sh.RowCount += 1
       c = sh.RowCount - 1
-      sh.Cells(c, cbe.pos("품명", True)).Text = "청구액"
-      sh.Cells(c, cbe.pos("금액", True)).Text = util.TRG(byv + byw, config.xxPICGUM, "")
-      sh.Cells(c, cbe.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+      sh.Cells(c, 인쇄창.pos("품명", True)).Text = "청구액"
+      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(byv + byw, config.xxPICGUM, "")
+      sh.Cells(c, 인쇄창.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       Return
     End If
 
@@ -231,11 +231,11 @@ Partial Public Class CHUNGU
     ts(4) = New FarPoint.Win.Spread.SortInfo(6, True, System.Collections.Comparer.Default)
 
     sh2.SortRows(0, sh2.RowCount, ts)
-    cbe.SortRows사용했다 = True
+    인쇄창.SortRows사용했다 = True
     ' The sorted values are written back over the same rows, starting at row 9. The row count does
     ' not change.
     For a = 0 To sh2.RowCount - 1
-      For b = 0 To cbe.fp.Sheets(0).ColumnCount - 1
+      For b = 0 To 인쇄창.fp.Sheets(0).ColumnCount - 1
         If b <= sh2.ColumnCount - 1 Then
           sh.Cells(a + 9, b).Value = sh2.Cells(a, b).Value
         End If
@@ -270,7 +270,7 @@ Partial Public Class CHUNGU
     sh.Cells(c, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
     sh.Cells(c, 1).Text = bzv
     sh.Cells(c, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-    sh.Cells(c, 3).Text = util.TRA(bzw, config.xxPICGUM, "", -1, -1)
+    sh.Cells(c, 3).Text = util.TRA(전월미수액, config.xxPICGUM, "", -1, -1)
     sh.Cells(c, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     sh.RowCount += 1
     c = sh.RowCount - 1
@@ -288,7 +288,7 @@ Partial Public Class CHUNGU
     sh.Cells(c, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
     sh.Cells(c, 1).Text = byq & "/" & byr
     sh.Cells(c, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-    sh.Cells(c, 3).Text = util.TRA(byx, config.xxPICGUM, "", -1, -1)
+    sh.Cells(c, 3).Text = util.TRA(당월매출액, config.xxPICGUM, "", -1, -1)
     sh.Cells(c, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     sh.RowCount += 1
     c = sh.RowCount - 1
@@ -297,8 +297,8 @@ Partial Public Class CHUNGU
     sh.Cells(c, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
     sh.Cells(c, 1).Text = byr
     sh.Cells(c, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-    ' 총합계 = bzw + byv + byw − byx, the same value as 총금액 in F태성바인텍.
-    sh.Cells(c, 3).Text = util.TRA(bzw + byv + byw - byx, config.xxPICGUM, "", -1, -1)
+    ' 총합계 = 전월미수액 + byv + byw − 당월매출액, the same value as 총금액 in F태성바인텍.
+    sh.Cells(c, 3).Text = util.TRA(전월미수액 + byv + byw - 당월매출액, config.xxPICGUM, "", -1, -1)
     sh.Cells(c, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     c = d
     '적요 내역
@@ -307,19 +307,19 @@ Partial Public Class CHUNGU
 
     ' Notes fill columns 5 to 9 downward from row d. The four balance rows already exist, so with
     ' 6 notes only two new rows are appended.
-    For a = 0 To bzy.Count - 1
+    For a = 0 To 비고목록.Count - 1
       If c > sh.RowCount - 1 Then
         sh.RowCount += 1
       End If
       sh.Cells(c, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-      If bzy(a)(1) = 5 Then
+      If 비고목록(a)(1) = 5 Then
         sh.Cells(c, 5).Text = "결제 : "
       Else
         sh.Cells(c, 5).Text = "메모 : "
       End If
-      sh.Cells(c, 6).Text = bzy(a)(0)
+      sh.Cells(c, 6).Text = 비고목록(a)(0)
       sh.Cells(c, 6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-      sh.Cells(c, 9).Text = util.TRA(bzy(a)(2), config.xxPICGUM, "", -1, -1)
+      sh.Cells(c, 9).Text = util.TRA(비고목록(a)(2), config.xxPICGUM, "", -1, -1)
       sh.Cells(c, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       c += 1
 

@@ -18,10 +18,10 @@ Partial Public Class CHUNGU
     Private bzd As Decimal
     Private bzf As Decimal
     ''' <summary>
-    ''' cbe is the print-preview window that cci builds and shows; it holds the workbook whose
+    ''' 인쇄창 is the print-preview window that cci builds and shows; it holds the workbook whose
     ''' sheets become the pages.
     ''' </summary>
-    Private cbe As frmPRINT
+    Private 인쇄창 As frmPRINT
     Private cbf As frmPRINT
     ''' <summary>
     ''' cbl borders header row 11 on the template; cbo borders each row that closes a group.
@@ -74,21 +74,21 @@ Partial Public Class CHUNGU
         If F청구내역채우기() = False Then Cursor = Cursors.Arrow : Exit Sub
 
         Dim fp0 As New FarPoint.Win.Spread.SheetView
-        cbe = New frmPRINT
-        cbe.fp.OpenExcel(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214406))
+        인쇄창 = New frmPRINT
+        인쇄창.fp.OpenExcel(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214406))
 
 
-        cbe.p이메일거래처 = mCust
-        cbe.p상호 = DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214436), mCust, False, False)
-        cbe.p휴대폰 = DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214448), mCust, False, False)
-        cbe.c팩스번호 = DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214460), mCust, False, False)
+        인쇄창.p이메일거래처 = mCust
+        인쇄창.p상호 = DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214436), mCust, False, False)
+        인쇄창.p휴대폰 = DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214448), mCust, False, False)
+        인쇄창.c팩스번호 = DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214460), mCust, False, False)
 
-        Dim spIN As FarPoint.Win.Spread.SheetView = cbe.fp.Sheets(0)
+        Dim spIN As FarPoint.Win.Spread.SheetView = 인쇄창.fp.Sheets(0)
         spIN.Protect = True : spIN.DefaultStyle.Locked = True : spIN.DefaultStyle.CellType = TxtCell
         spIN.RowCount = 46 : spIN.ColumnCount = 8
         ' Sheet column 0 is a margin and data fills columns 1 to 7, so spFIELD must have exactly
         ' seven entries (upper bound 6).
-        If spIN.ColumnCount - 1 <> cbf.spFIELD.GetUpperBound(0) + 1 Then Cursor = Cursors.Arrow : MsgBox("지금 FORM에서는 " + (cbf.spFIELD.GetUpperBound(0) + 1).ToString + "개의 필드 받아 인쇄하기가 됩니다.", MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214518)) : cbe.Dispose() : Exit Sub
+        If spIN.ColumnCount - 1 <> cbf.spFIELD.GetUpperBound(0) + 1 Then Cursor = Cursors.Arrow : MsgBox("지금 FORM에서는 " + (cbf.spFIELD.GetUpperBound(0) + 1).ToString + "개의 필드 받아 인쇄하기가 됩니다.", MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214518)) : 인쇄창.Dispose() : Exit Sub
 
         Dim PicCell As New FarPoint.Win.Spread.CellType.ImageCellType
         ' The image spans rows 4 to 9 and columns 4 to 7.
@@ -108,12 +108,12 @@ Partial Public Class CHUNGU
 
         ' The formatted first sheet is cloned before any data is written, so every later page
         ' starts from the same blank layout.
-        fp0 = fpClone(cbe.fp.Sheets(0)) '원본
+        fp0 = fpClone(인쇄창.fp.Sheets(0)) '원본
 
         ' Removing from the end keeps the lower indexes valid; only sheet 0 remains to receive the
         ' first page.
-        For i As Integer = cbe.fp.Sheets.Count - 1 To 1 Step -1
-            cbe.fp.Sheets.RemoveAt(i)
+        For i As Integer = 인쇄창.fp.Sheets.Count - 1 To 1 Step -1
+            인쇄창.fp.Sheets.RemoveAt(i)
         Next
 
 
@@ -137,10 +137,10 @@ Partial Public Class CHUNGU
             ' later pages are fresh template clones.
             If iRO = GroupR1 Then
                 If iSH <> -1 Then
-                    cbe.fp.Sheets.Add(fpClone(fp0))
+                    인쇄창.fp.Sheets.Add(fpClone(fp0))
                 End If
                 iSH = iSH + 1
-                With cbe.fp.Sheets(iSH)
+                With 인쇄창.fp.Sheets(iSH)
 
                     .Cells(3, 1).CellType = TxtCell
                     If ck기간표시.Checked Then
@@ -155,7 +155,7 @@ Partial Public Class CHUNGU
 
                 End With
             End If
-            With cbe.fp.Sheets(iSH)
+            With 인쇄창.fp.Sheets(iSH)
                 For iC = 0 To cbf.spFIELD.GetUpperBound(0)
                     .Cells(iRO, iC + 1).CellType = TxtCell
                     .Cells(iRO, iC + 1).HorizontalAlignment = cbf.fpS.Cells(iR, iC).HorizontalAlignment
@@ -173,8 +173,8 @@ Partial Public Class CHUNGU
             ' On the final row OrElse short-circuits, so the stale NEXT value is never compared;
             ' otherwise a change in the key ends the group.
             If iR = cbf.fpS.RowCount - 1 OrElse mGroup_CompareFieldCURR <> mGroup_CompareFieldNEXT Then
-                cbe.fp.Sheets(iSH).Cells(iRO, 1, iRO, cbe.fp.Sheets(iSH).ColumnCount - 1).Border = cbo
-                cbe.fp.Sheets(iSH).Cells(iRO, cbe.fp.Sheets(iSH).ColumnCount - 1).Text = TRG(GroupSumCURR, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214612))
+                인쇄창.fp.Sheets(iSH).Cells(iRO, 1, iRO, 인쇄창.fp.Sheets(iSH).ColumnCount - 1).Border = cbo
+                인쇄창.fp.Sheets(iSH).Cells(iRO, 인쇄창.fp.Sheets(iSH).ColumnCount - 1).Text = TRG(GroupSumCURR, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214612))
 
                 mGroup_CompareFieldCURR = mGroup_CompareFieldNEXT
                 ' Resetting the sum here starts the next group at zero, even when the group
@@ -194,21 +194,21 @@ Partial Public Class CHUNGU
         ' last sheet's grand total.
         lGubunSum = bzb - bzf + bzd
 
-        For iSH = 0 To cbe.fp.Sheets.Count - 1
-            With cbe.fp.Sheets(iSH)
-                .SheetName = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214618) + (iSH + 1).ToString + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214632) + cbe.fp.Sheets.Count.ToString
+        For iSH = 0 To 인쇄창.fp.Sheets.Count - 1
+            With 인쇄창.fp.Sheets(iSH)
+                .SheetName = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214618) + (iSH + 1).ToString + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214632) + 인쇄창.fp.Sheets.Count.ToString
 
                 .Cells(3, 7).CellType = TxtCell : .Cells(3, 7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
                 ' Page receives the one-based sheet number before the call and is reset to 0 after
                 ' the loop.
-                Page = iSH + 1 : .Cells(3, 7).Text = F인쇄시각(cbe.fp.Sheets.Count)
+                Page = iSH + 1 : .Cells(3, 7).Text = F인쇄시각(인쇄창.fp.Sheets.Count)
 
                 .Cells(8, 2).CellType = TxtCell : .Cells(8, 2).Formula = ""
                 .Cells(8, 2).Text = TRG(lGubunSum + byv + byw, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214638)) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214644)
 
                 ' Only the last sheet gets the three-line total block: byv plus byw, the balance,
                 ' and their sum.
-                If iSH = cbe.fp.Sheets.Count - 1 Then
+                If iSH = 인쇄창.fp.Sheets.Count - 1 Then
                     .Cells(42, 7, 44, 7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 
                     .Cells(42, 7).Text = TRG(byv + byw, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214650)).Trim
@@ -218,15 +218,15 @@ Partial Public Class CHUNGU
             End With
         Next
 
-        Page = 0 : cbe.is그대로찍기모드 = True : cbe.is계산서 = True : cbe.is인쇄일시표시 = False
+        Page = 0 : 인쇄창.is그대로찍기모드 = True : 인쇄창.is계산서 = True : 인쇄창.is인쇄일시표시 = False
 
-        cbe.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214668)
+        인쇄창.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214668)
 
 
         ' When the config value is 0 the preview opens as a child of n메인폼; otherwise it is a
         ' separate top-level window.
-        Cursor = Cursors.Arrow : If cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214686), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214702), "") = 0 Then cbe.MdiParent = n메인폼
-        al독립폼.Add(New Object() {cbe, ""})
-        cbe.Show()
+        Cursor = Cursors.Arrow : If cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214686), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214702), "") = 0 Then 인쇄창.MdiParent = n메인폼
+        al독립폼.Add(New Object() {인쇄창, ""})
+        인쇄창.Show()
     End Sub
 End Class

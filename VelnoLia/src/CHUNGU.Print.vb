@@ -9,7 +9,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
     ''' routines and return. Otherwise the saved layout string is parsed into column definitions on
     ''' a new frmPRINT, every year's transaction table is read into one DataTable, and that table is
     ''' sorted and walked once. Sales rows are merged into parallel arrays and written as sheet
-    ''' rows, while payment rows are summed into byx and queued in bzy. Opening and closing balances
+    ''' rows, while payment rows are summed into 당월매출액 and queued in 비고목록. Opening and closing balances
     ''' are then read, and the finishing routine for the layout runs before the preview is shown.
     ''' </summary>
     Private Sub 출력_양식(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt인쇄.Click
@@ -75,19 +75,19 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         Dim tmpSQL As String = ""
 
 
-        cbe = New frmPRINT
+        인쇄창 = New frmPRINT
         Dim ItemValue As Decimal
 
 
         ' The default sheet fpS is removed so the sheet added later becomes Sheets(0), which the
         ' row loop appends to.
-        al독립폼.Add(New Object() {cbe, ""})
-        cbe.fp.Sheets.Remove(cbe.fpS)
-        cbe.is엑셀헤더표시 = False
+        al독립폼.Add(New Object() {인쇄창, ""})
+        인쇄창.fp.Sheets.Remove(인쇄창.fpS)
+        인쇄창.is엑셀헤더표시 = False
 
-        cbe.p이메일거래처 = mCust
-        cbe.p상호 = GuraeRead("상호", mCust)
-        cbe.p휴대폰 = GuraeRead("휴대폰", mCust)
+        인쇄창.p이메일거래처 = mCust
+        인쇄창.p상호 = GuraeRead("상호", mCust)
+        인쇄창.p휴대폰 = GuraeRead("휴대폰", mCust)
 
         If bzu = 5 Then
             ' Layout 5 skips layout-string parsing, and F태성바인텍 is called again with stage 2 after
@@ -108,8 +108,8 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                     SIGN("대용라벨양식이 설정되어 있지 않습니다.", 2)
                     Exit Sub
                 End If
-                cbe.Text = "대용라벨 사용자출력"
-                cbe.Title = "대용라벨 사용자출력"
+                인쇄창.Text = "대용라벨 사용자출력"
+                인쇄창.Title = "대용라벨 사용자출력"
             Else
                 ' A non-empty saved margin text becomes the title cbg; otherwise a fixed caption
                 ' is used, and cbg is also written into cell (0, 0) below.
@@ -118,9 +118,9 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                 Else
                     cbg = "견적서,청구서 출력"
                 End If
-                cbe.MeText양식여백 = cbg
-                cbe.Text = cbg & " - " & lb거래처.Text & " - " & YEAR4(byq) & " ~ " & YEAR4(byr)
-                cbe.Title = cbe.Text
+                인쇄창.MeText양식여백 = cbg
+                인쇄창.Text = cbg & " - " & lb거래처.Text & " - " & YEAR4(byq) & " ~ " & YEAR4(byr)
+                인쇄창.Title = 인쇄창.Text
             End If
             Dim 항목수 As Integer
             항목수 = Val(SUBS(문자열, 1, 2))
@@ -132,7 +132,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
             End If
             ' spFIELD holds one row per output column with five slots: item name, alignment
             ' marker, FF columns 5 and 2, and the zero-based item number.
-            ReDim cbe.spFIELD(항목수 - 1, 4)
+            ReDim 인쇄창.spFIELD(항목수 - 1, 4)
 
             myFps.ColumnCount = 항목수
             Dim SUB순번 As Integer
@@ -141,24 +141,24 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                 ' count: column 1 reads position 3, column 2 reads position 7, column 3 reads
                 ' position 11.
                 SUB순번 = Val(SUBS(문자열, 4 * ii - 1, 2))
-                cbe.spFIELD(ii - 1, 0) = FF(SUB순번, 1)
+                인쇄창.spFIELD(ii - 1, 0) = FF(SUB순번, 1)
                 myFps.ColumnHeader.Cells(0, ii - 1).Text = FF(SUB순번, 1)
                 myFps.ColumnHeader.Cells(0, ii - 1).HorizontalAlignment = CellHorizontalAlignment.Center
                 If ii = 1 Then
                     ' The first column always gets an empty marker, so its data cells are
                     ' left-aligned by the row loop, while the other columns take their marker from
                     ' FF.
-                    cbe.spFIELD(ii - 1, 1) = ""
+                    인쇄창.spFIELD(ii - 1, 1) = ""
                 Else
-                    cbe.spFIELD(ii - 1, 1) = FF(SUB순번, 4)
+                    인쇄창.spFIELD(ii - 1, 1) = FF(SUB순번, 4)
                 End If
-                cbe.spFIELD(ii - 1, 2) = FF(SUB순번, 5)
-                cbe.spFIELD(ii - 1, 3) = FF(SUB순번, 2)
-                cbe.spFIELD(ii - 1, 4) = SUB순번 - 1
+                인쇄창.spFIELD(ii - 1, 2) = FF(SUB순번, 5)
+                인쇄창.spFIELD(ii - 1, 3) = FF(SUB순번, 2)
+                인쇄창.spFIELD(ii - 1, 4) = SUB순번 - 1
             Next
             ' Loads renamed headers into spFIELD항목변경, which replace the default header text in row
             ' 8.
-            cbe.F항목변경값불러오기(양식끝번호, 0)
+            인쇄창.F항목변경값불러오기(양식끝번호, 0)
             ' At least four columns are required because rows 2 to 7 span columns 0–2 on the left
             ' and column 3 onward on the right.
             If myFps.ColumnCount < 4 Then
@@ -212,26 +212,26 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                 ' Row 8 repeats the column headers as ordinary cells so they print with the body,
                 ' and a non-empty renamed header takes their place.
                 myFps.Columns.Get(i).CellType = TxtCell : myFps.Cells(8, i).Text = myFps.ColumnHeader.Cells(0, i).Text
-                If cbe.spFIELD항목변경.Length > 0 Then
-                    If cbe.spFIELD항목변경(i) <> "" Then myFps.Cells(8, i).Text = cbe.spFIELD항목변경(i)
+                If 인쇄창.spFIELD항목변경.Length > 0 Then
+                    If 인쇄창.spFIELD항목변경(i) <> "" Then myFps.Cells(8, i).Text = 인쇄창.spFIELD항목변경(i)
                 End If
                 myFps.Cells(8, i).BackColor = Color.WhiteSmoke : myFps.Cells(8, i).HorizontalAlignment = CellHorizontalAlignment.Center
             Next
 
             MainUt.F견적서청구서폰트(myFps, 1)
-            ' A clone of myFps is added, so data rows are appended to cbe.fp.Sheets(0) while myFps
+            ' A clone of myFps is added, so data rows are appended to 인쇄창.fp.Sheets(0) while myFps
             ' itself stays unchanged.
-            cbe.fp.Sheets.Add(fpClone(myFps))
-            cbe.is공급자인쇄 = True
+            인쇄창.fp.Sheets.Add(fpClone(myFps))
+            인쇄창.is공급자인쇄 = True
         End If
-        cbe.is견적서 = True
-        cbe.is청구서 = True
-        cbe.is외곽선 = False : cbe.is그리드 = False : cbe.is스킨 = False
-        cbe.c팩스번호 = bzt.Trim()
-        cbe.c환경폭디폴트 = "150"
-        cbe.c환경줄디폴트 = "40"
-        cbe.c환경폰트디폴트 = "Gulim"
-        cbe.c도장디폴트 = "도장"
+        인쇄창.is견적서 = True
+        인쇄창.is청구서 = True
+        인쇄창.is외곽선 = False : 인쇄창.is그리드 = False : 인쇄창.is스킨 = False
+        인쇄창.c팩스번호 = bzt.Trim()
+        인쇄창.c환경폭디폴트 = "150"
+        인쇄창.c환경줄디폴트 = "40"
+        인쇄창.c환경폰트디폴트 = "Gulim"
+        인쇄창.c도장디폴트 = "도장"
 
         ' Layout 4 is refused here with a message; for all other layouts strDTP excludes records
         ' whose 업무구분 equals it.
@@ -246,7 +246,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
 
 
         ' Totals are reset so repeated clicks do not add to the previous run.
-        byv = 0 : byw = 0 : byx = 0 : byy = 0 : byz = 0
+        byv = 0 : byw = 0 : 당월매출액 = 0 : byy = 0 : byz = 0
 
         ' Emptying bzk makes StrASCAN match only lines merged in this run.
         ReDim bzk(-1), bzg(-1), bzh(-1), bzi(-1), bzj(-1), bzn(-1), bzl(-1), bzm(-1)
@@ -261,8 +261,8 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
             Case 6
                 F장미(True)
         End Select
-        bzy = New ArrayList
-        bzx = New ArrayList
+        비고목록 = New ArrayList
+        상세목록 = New ArrayList
         bym = New System.Data.DataTable
 
         ' With the until-now option, the query end moves to the virtual clock and the year loop is
@@ -312,7 +312,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         If ck기간입금액_현재.Checked = True Then
             bzz = 0
             ' Records after the period end exist only because the end date was extended, and they
-            ' count as payments in byx and bzz without being listed. The text comparison relies on
+            ' count as payments in 당월매출액 and bzz without being listed. The text comparison relies on
             ' DTOC producing dates that sort as text.
             byo.RowFilter = "거래일자> '" & byr & "'"
             For j = 0 To byo.Count - 1
@@ -330,7 +330,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                     Else
                         ItemValue = cam
                     End If
-                    byx = byx + ItemValue
+                    당월매출액 = 당월매출액 + ItemValue
                     bzz = bzz + ItemValue
                 End If
             Next j
@@ -379,15 +379,15 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                 '--------------------------------------------------------
                 If bzu = 5 Then
                     ' Layout 5 also groups by date plus cad padded to 10, keeping summed amount,
-                    ' VAT and total in bzx.
+                    ' VAT and total in 상세목록.
                     tmpSTR2 = cao & drSTR(cad, 10)
-                    k = altASCAN(bzx, tmpSTR2)
+                    k = altASCAN(상세목록, tmpSTR2)
                     If k = -1 Then
-                        bzx.Add(New Object() {tmpSTR2, cam, can, cam + can})
+                        상세목록.Add(New Object() {tmpSTR2, cam, can, cam + can})
                     Else
-                        bzx(k)(1) = bzx(k)(1) + cam
-                        bzx(k)(2) = bzx(k)(2) + can
-                        bzx(k)(3) = bzx(k)(3) + cam + can
+                        상세목록(k)(1) = 상세목록(k)(1) + cam
+                        상세목록(k)(2) = 상세목록(k)(2) + can
+                        상세목록(k)(3) = 상세목록(k)(3) + cam + can
                     End If
                 End If
 
@@ -396,7 +396,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
             End If
 
             ' Payment rows use the same rule as the extended-period check, and each one is queued
-            ' in bzy with its date, routine and value for the finishing routine.
+            ' in 비고목록 with its date, routine and value for the finishing routine.
             If (cac = 5) Or (cac = 11 And mCust = cag) Or (cac = 12 And mCust = cah) Or (cac = 28 And mCust = cah) Then
                 If (cac = 11) Then
                     ItemValue = cam + can
@@ -404,25 +404,25 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                     ItemValue = cam
                 End If
 
-                byx = byx + ItemValue
-                bzy.Add(New Object() {cao, cac, ItemValue})
+                당월매출액 = 당월매출액 + ItemValue
+                비고목록.Add(New Object() {cao, cac, ItemValue})
             End If
             ' Every sales row gets its own sheet row except on layouts 4 and 5; when cfgFWORK is
             ' 38, rows with product code 96 are left out.
             If ((cac = 1) Or (cac = 3) Or (cac = 22)) And bzu <> 4 And bzu <> 5 And (cfgFWORK <> 38 Or (cfgFWORK = 38 And cae <> 96)) Then
 
-                With cbe.fp.Sheets(0)
+                With 인쇄창.fp.Sheets(0)
                     .RowCount = .RowCount + 1
                     L = .RowCount - 1
                     ' The item name in spFIELD picks the cell content, and Select Case runs only
                     ' the first Case that matches.
-                    For M = 0 To cbe.spFIELD.GetUpperBound(0)
-                        If cbe.spFIELD(M, 1) = "" Then
+                    For M = 0 To 인쇄창.spFIELD.GetUpperBound(0)
+                        If 인쇄창.spFIELD(M, 1) = "" Then
                             .Cells(L, M).HorizontalAlignment = CellHorizontalAlignment.Left
                         Else
                             .Cells(L, M).HorizontalAlignment = CellHorizontalAlignment.Right
                         End If
-                        문자열 = cbe.spFIELD(M, 0)
+                        문자열 = 인쇄창.spFIELD(M, 0)
                         Select Case 문자열
                             Case "거래일자"
                                 .Cells(L, M).Text = YEAR4(cao)
@@ -531,11 +531,11 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
 
 
         bza = CUSTJAN_DATE(byj, byr, , mCust)
-        ' bzv is the day before the period start, so bzw is the balance carried into the period
+        ' bzv is the day before the period start, so 전월미수액 is the balance carried into the period
         ' and bza is the balance at its end; a period starting on the 1st reads the last day of
         ' the previous month.
         bzv = DTOC(CTOD(YEAR4(byq)).AddDays(-1))
-        bzw = CUSTJAN_DATE(byj, bzv, , mCust)
+        전월미수액 = CUSTJAN_DATE(byj, bzv, , mCust)
         byj.Close()
 
         ' The finishing routine depends on the layout: layouts 1 to 3 and 6 use F표준, while 5 and 7
@@ -557,11 +557,11 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         ' The preview opens inside the main MDI window unless the 상단막대출력 setting is non-zero, in
         ' which case it opens as its own window.
         If cfg숫자("출력디폴트", "상단막대출력") = 0 Then
-            cbe.MdiParent = config.n메인폼
+            인쇄창.MdiParent = config.n메인폼
         End If
 
 
-        cbe.Show()
+        인쇄창.Show()
 
 
 

@@ -73,7 +73,7 @@ Partial Public Class Desk서비스메신저
         ' The insert and the follow-up update go out as one batch. The update sets 순번 to
         ' @@identity on the row for today's StrGetDate whose 순번 matches the marker.
         Try
-            If hpj = False Then
+            If is추가모드 = False Then
                 mycmd.CommandText = "insert into bb_barcode (출력시간,비만클리닉문구,예약만들기문구,의사지시1, 의사지시2 ,서버출력시간, 서버출력완료시간, 발신번호, 수신번호,문자전송요청시간, 호출요청시간,출력확인요청시간,호출분류, 유형3번호) " & _
                             "values (@출력시간,@비만클리닉문구,@예약만들기문구,@의사지시1, @의사지시2, @서버출력시간, @서버출력완료시간, @발신번호, @수신번호,@문자전송요청시간, @호출요청시간,@출력확인요청시간,@호출분류, @유형3번호); " & _
                              "update bb_barcode set 순번 = @@identity where 출력시간 = " & StrGetDate & _
@@ -104,9 +104,9 @@ Partial Public Class Desk서비스메신저
             Dim ftp As New k_FTP
             Dim s하드디스크문자열 As String
             Try
-                ' Only the hpj True path reads @@identity again here. Both paths already set hql
+                ' Only the is추가모드 True path reads @@identity again here. Both paths already set hql
                 ' to the 순번 stamped by the save.
-                If hpj = True Then
+                If is추가모드 = True Then
                     mycmd.CommandText = "Select @@identity"
                     hql = mycmd.ExecuteScalar
                 End If

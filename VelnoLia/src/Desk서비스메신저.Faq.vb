@@ -141,8 +141,8 @@ Partial Public Class Desk서비스메신저
         If RS(3456) Then Exit Sub
 
 
-        ' hpj False means sub첨부경로 has not run yet, so it runs before the paths below are built.
-        If hpj = False Then sub첨부경로()
+        ' is추가모드 False means sub첨부경로 has not run yet, so it runs before the paths below are built.
+        If is추가모드 = False Then sub첨부경로()
         Dim FCheck As String, FTo As String, FFrom As String
 
         ' The remote file name uses hql, which ctmMAC복사_Click sets from the active sheet row.

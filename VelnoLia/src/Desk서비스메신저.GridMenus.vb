@@ -514,10 +514,10 @@ Partial Public Class Desk서비스메신저
 
         tb질문.Focus()
 
-        ' hpj and hpk are both set before F폼활성화(False) is called, so they are already in place
+        ' is추가모드 and is질문수정 are both set before F폼활성화(False) is called, so they are already in place
         ' when that call runs.
-        hpj = True
-        hpk = True
+        is추가모드 = True
+        is질문수정 = True
         F폼활성화(False)
 
         lb평균처리시간라벨.Enabled = True

@@ -18,16 +18,16 @@ Partial Public Class Desk서비스메신저
     Private hph As String
     Private hpi As String
     ''' <summary>
-    ''' hpp holds the column-width part of the saved layout string, from character 19 on. 칼럼정보적용
+    ''' 칼럼폭설정 holds the column-width part of the saved layout string, from character 19 on. 칼럼정보적용
     ''' reads it in 3-character slices and then cuts off the part it has read.
     ''' </summary>
-    Private hpp As String
+    Private 칼럼폭설정 As String
     ''' <summary>
-    ''' hpq is the saved layout string and hpr a second stored value whose first character sets
+    ''' 저장화면설정 is the saved layout string and hpr a second stored value whose first character sets
     ''' ctm완료답변제외. hps is the default layout, hpt the key the layout is read from, and hpu the key
     ''' for hpr.
     ''' </summary>
-    Private hpq As String
+    Private 저장화면설정 As String
     Private hpr As String
     Private hps As String = ""
     Private hpt As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("hpt")
@@ -109,20 +109,20 @@ Partial Public Class Desk서비스메신저
         End If
         ' The layout is read with hps as the default. A value that is present but blank is
         ' replaced by hps on the next line.
-        hpq = cfgRead(hpt, hps, "")   '화면사이즈
+        저장화면설정 = cfgRead(hpt, hps, "")   '화면사이즈
         hpr = cfgRead(hpu, "", "")
 
-        If hpq.Trim = "" Then hpq = hps
+        If 저장화면설정.Trim = "" Then 저장화면설정 = hps
         '화면크기
-        MainUt.F폼조정_독립(Me, drVAL(SUBS(hpq, 9, 5), True), drVAL(SUBS(hpq, 14, 5), True), drVAL(SUBS(hpq, 5, 4), True), drVAL(SUBS(hpq, 1, 4), True), False)
-        ' Characters 1-4, 5-8, 9-13 and 14-18 of hpq are the four numbers given to F폼조정_독립 above.
+        MainUt.F폼조정_독립(Me, drVAL(SUBS(저장화면설정, 9, 5), True), drVAL(SUBS(저장화면설정, 14, 5), True), drVAL(SUBS(저장화면설정, 5, 4), True), drVAL(SUBS(저장화면설정, 1, 4), True), False)
+        ' Characters 1-4, 5-8, 9-13 and 14-18 of 저장화면설정 are the four numbers given to F폼조정_독립 above.
         ' Everything from character 19 on is the column-width list.
-        hpp = SUBS(hpq, 19, 10000000)
+        칼럼폭설정 = SUBS(저장화면설정, 19, 10000000)
 
         ' A saved width list shorter than the default list is thrown away for the default. For
         ' example, 30 saved characters against 60 default characters means the default is used.
-        If hpp.TrimEnd.Length < SUBS(hps, 19, 10000000).TrimEnd.Length Then
-            hpp = SUBS(hps, 19, 10000000)
+        If 칼럼폭설정.TrimEnd.Length < SUBS(hps, 19, 10000000).TrimEnd.Length Then
+            칼럼폭설정 = SUBS(hps, 19, 10000000)
         End If
 
         hqk = New fp유틸(fp)
@@ -279,12 +279,12 @@ Partial Public Class Desk서비스메신저
     Private Sub 칼럼정보적용()
         Dim no As Integer, nWIDTH As Integer
         For no = 0 To fpS.Columns.Count - 1
-            ' Column n reads characters n*3+1 to n*3+3. With hpp "120080", column 0 gets width 120
+            ' Column n reads characters n*3+1 to n*3+3. With 칼럼폭설정 "120080", column 0 gets width 120
             ' and column 1 gets width 80. A slice that yields 0 gives width 50.
-            nWIDTH = drVAL(SUBS(hpp, no * 3 + 1, 3), True)
+            nWIDTH = drVAL(SUBS(칼럼폭설정, no * 3 + 1, 3), True)
             fpS.Columns(no).Width = IIf(nWIDTH = 0, 50, nWIDTH)
         Next
-        hpp = SUBS(hpp, fpS.Columns.Count * 3 + 1, 10000000)
+        칼럼폭설정 = SUBS(칼럼폭설정, fpS.Columns.Count * 3 + 1, 10000000)
 
         ' The menu item is ticked when the first character of hpr matches the stored marker.
         ctm완료답변제외.Checked = SUBS(hpr, 1, 1) = 교체(131956)

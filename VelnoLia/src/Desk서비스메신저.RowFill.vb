@@ -23,7 +23,7 @@ Partial Public Class Desk서비스메신저
     ''' <summary>
     ''' Latest 상담일시 already announced with a balloon; each chart row with a later time raises it.
     ''' </summary>
-    Dim hrj As String
+    Dim 최근알림상담일시 As String
     '----------------------------------------------------------
     Dim hqj As System.Drawing.Font
 
@@ -236,8 +236,8 @@ Partial Public Class Desk서비스메신저
             ' font is cleared.
             fpS.Cells(iRow, hqk.pos("상담결과", True, True)).Font = hqj
             '--------------------------------------------------------------------
-            If hqo > hrj Then
-                hrj = hqo '우선순위
+            If hqo > 최근알림상담일시 Then
+                최근알림상담일시 = hqo '우선순위
                 ' The balloon shows on the main form's tray icon for 5000 ms, with hqv and hqw as
                 ' its text.
                 util.Notify풍선알림(config.n메인폼.NotifyIcon1, "상담알림", hqv, hqw, 5000, True, ToolTipIcon.Info)

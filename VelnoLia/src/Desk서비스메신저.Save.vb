@@ -9,11 +9,11 @@ Partial Public Class Desk서비스메신저
     ''' </summary>
     Public is보조창모드 As Boolean
     ''' <summary>
-    ''' hpj is True after bt추가 and False after bt수정; hpk is True only when a claimed inquiry's
+    ''' is추가모드 is True after bt추가 and False after bt수정; is질문수정 is True only when a claimed inquiry's
     ''' process code starts with Q01, which sends the save down the question-edit branch; hpx, when
     ''' set, makes the next save use the urgent label once and is then cleared.
     ''' </summary>
-    Dim hpj, hpk, hpx As Boolean
+    Dim is추가모드, is질문수정, hpx As Boolean
 
     Dim hqk As fp유틸
 
@@ -30,9 +30,9 @@ Partial Public Class Desk서비스메신저
     Dim hqz As String
     Dim hrd As String
     ''' <summary>
-    ''' hro names the table for the SELECT; the UPDATE always writes to 서비스메신저.
+    ''' 조회테이블명 names the table for the SELECT; the UPDATE always writes to 서비스메신저.
     ''' </summary>
-    Dim hro As String
+    Dim 조회테이블명 As String
 
 
     Private Sub bt추가_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt추가.Click
@@ -77,8 +77,8 @@ Partial Public Class Desk서비스메신저
 
         tb답변.Focus()
 
-        hpj = True
-        hpk = False
+        is추가모드 = True
+        is질문수정 = False
 
         hse(False)
 
@@ -109,7 +109,7 @@ Partial Public Class Desk서비스메신저
         F선택행입력세팅()
         hql = CInt(fpS.Cells(rNo, hqk.pos("번호", True, True)).Value)
         ' hql is an Integer, so only a number is joined into this SQL.
-        Dim sql As String = "SELECT * FROM " & hro & " WHERE 번호 = " & hql
+        Dim sql As String = "SELECT * FROM " & 조회테이블명 & " WHERE 번호 = " & hql
         conn = New OleDbConnection(config.HostConnStr)
         conn.Open()
         da = New OleDbDataAdapter(sql, conn)
@@ -178,19 +178,19 @@ Partial Public Class Desk서비스메신저
         tb답변자.ReadOnly = False
         tb답변.ReadOnly = False
 
-        hpj = False
-        hpk = False
+        is추가모드 = False
+        is질문수정 = False
 
         hse(False)
 
         tb답변.Focus()
 
-        ' Only process codes beginning with Q01 let staff edit the question, and hpk routes the
+        ' Only process codes beginning with Q01 let staff edit the question, and is질문수정 routes the
         ' next save to the question-edit branch.
         If drLEFT(hqt, 3) = "Q01" Then
             tb질문.ReadOnly = False
             tb질문.Focus()
-            hpk = True
+            is질문수정 = True
         End If
 
         lb평균처리시간라벨.Enabled = True
@@ -229,7 +229,7 @@ Partial Public Class Desk서비스메신저
 
         ' This runs after the hpx branch, so a question edit overrides the urgent label; hpx has
         ' already been cleared.
-        If hpk Then
+        If is질문수정 Then
             hqx = "질문수정메신저전송"
             ' The question-edit timestamp is one hour ahead of the server clock, and hqp is
             ' blanked.

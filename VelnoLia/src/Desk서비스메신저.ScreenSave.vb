@@ -3,7 +3,7 @@ Partial Public Class Desk서비스메신저
     ''' <summary>
     ''' Saves the layout that Load reads back: height and width (4 digits each), top and left (5
     ''' each) and every grid column width (3 each) under hpt, written only when it differs from what
-    ''' was loaded (hpq); and under hpu the marker 칼럼정보적용 tests for ctm완료답변제외 (empty when
+    ''' was loaded (저장화면설정); and under hpu the marker 칼럼정보적용 tests for ctm완료답변제외 (empty when
     ''' unchecked).
     ''' </summary>
     Private Sub 화면정보저장()
@@ -15,7 +15,7 @@ Partial Public Class Desk서비스메신저
         For n As Integer = 0 To fpS.Columns.Count - 1
             s1 &= drSTR(fpS.Columns(n).Width, 3)
         Next
-        If hpq <> s1 Then cfg(hpt, s1)
+        If 저장화면설정 <> s1 Then cfg(hpt, s1)
 
         Dim s2 As String = StrIF(ctm완료답변제외.Checked, 교체(131956), "")
         If hpr <> s2 Then cfg(hpu, s2)

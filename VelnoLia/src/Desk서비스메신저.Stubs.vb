@@ -23,7 +23,7 @@ Partial Public Class Desk서비스메신저
     End Sub
 
     ''' <summary>
-    ''' Switches between browsing (True) and writing (False, set by add/edit/notice with hpj and hpk):
+    ''' Switches between browsing (True) and writing (False, set by add/edit/notice with is추가모드 and is질문수정):
     ''' the class's screen-mode switch, fs화면모드.
     ''' </summary>
     Private Sub F폼활성화(ByVal b목록 As Boolean)
