@@ -10,7 +10,7 @@ Imports System.Web.HttpUtility
 ''' Parses one packed bulletin for a region into public fields that the caller reads after
 ''' client날씨환율공지 returns True, and fills a region ComboBox from a list kept from that same bulletin.
 ''' The response is read by fixed position and must have at least 25 fields; sub-fields are split
-''' further with separators taken from xAry. F지역초기화 reads cwf, which only client날씨환율공지 sets, so a
+''' further with separators taken from xAry. F지역초기화 reads 지역목록원문, which only client날씨환율공지 sets, so a
 ''' bulletin must be loaded before the picker is filled.
 ''' </summary>
 Public Class CWeather
@@ -34,9 +34,9 @@ Public Class CWeather
     ''' Raw region list taken from field 19 of the last loaded bulletin; Nothing until a load
     ''' reaches that step.
     ''' </summary>
-    Private cwf As String
+    Private 지역목록원문 As String
     Public Sub F지역초기화(cb지역 As ComboBox, init지역 As Integer)
-        Dim a() As String = drSPLIT(cwf, xAry(1), 0, 1000)
+        Dim a() As String = drSPLIT(지역목록원문, xAry(1), 0, 1000)
         cb지역.Items.Clear()
         For i As Integer = 0 To a.Length - 1
             cb지역.Items.Add(a(i))
@@ -114,7 +114,7 @@ Public Class CWeather
 
             Dim _송정CCTV As String = a(18)
 
-            cwf = a(19)
+            지역목록원문 = a(19)
 
             Dim _전국사고건수CCTV As String = a(20)
 

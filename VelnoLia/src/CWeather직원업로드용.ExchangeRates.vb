@@ -8,7 +8,7 @@ Partial Public Class CWeather직원업로드용
     ''' Downloads the weather service's XML for today (F현재예보_직원업로드용) and tomorrow (F내일예보_직원업로드용) and a bank's
     ''' exchange-rate page (F환율정보_직원업로드용), reduces each to summary text, and stores the raw text
     ''' through WriteXML서버 on the given connection. Results are handed back through shared fields
-    ''' rather than return values: cws holds the weather line, cww the rate timestamp, cwy the coded
+    ''' rather than return values: cws holds the weather line, cww the rate timestamp, 환율줄목록 the coded
     ''' rate entries and cwx those entries joined. cxh receives error messages, and cxs is only ever
     ''' appended to, so it grows across calls to F내일예보_직원업로드용. Both weather methods reset cws at the start,
     ''' so a caller must read cws after one weather call before making the next.
@@ -18,7 +18,7 @@ Partial Public Class CWeather직원업로드용
     ''' One entry for each rate line from index 3 on, each prefixed with a code so that Array.Sort
     ''' puts the listed currencies first, in code order, and every other currency after them.
     ''' </summary>
-    Dim cwy() As String
+    Dim 환율줄목록() As String
 
     ''' <summary>
     ''' Downloads the current forecast on every call, with no lookup in the store, and leaves the
@@ -259,37 +259,37 @@ Partial Public Class CWeather직원업로드용
             cww = cww & " " & util.YOIL(cww, False) & "00"
             ' An upper bound of Count minus 4 gives one slot for each line from index 3. For
             ' example, 10 lines give bound 6, which is 7 slots for indices 3 to 9.
-            ReDim cwy(f1.Count - 1 - 3)
+            ReDim 환율줄목록(f1.Count - 1 - 3)
             For i = 3 To f1.Count - 1
-                Dim cwz As String
-                cwz = util.drLEFT(f1.Item(i), 3)
-                If cwz = "AED" Then
-                    cwy(i - 3) = "#102" & f1.Item(i)
-                ElseIf cwz = "USD" Then
-                    cwy(i - 3) = "#104" & f1.Item(i)
-                ElseIf cwz = "EUR" Then
-                    cwy(i - 3) = "#106" & f1.Item(i)
-                ElseIf cwz = "GBP" Then
-                    cwy(i - 3) = "#108" & f1.Item(i)
-                ElseIf cwz = "CAD" Then
-                    cwy(i - 3) = "#110" & f1.Item(i)
-                ElseIf cwz = "CHF" Then
-                    cwy(i - 3) = "#112" & f1.Item(i)
-                ElseIf cwz = "SEK" Then
-                    cwy(i - 3) = "#114" & f1.Item(i)
-                ElseIf cwz = "AUD" Then
-                    cwy(i - 3) = "#116" & f1.Item(i)
-                ElseIf cwz = "DKK" Then
-                    cwy(i - 3) = "#118" & f1.Item(i)
+                Dim 증권값 As String
+                증권값 = util.drLEFT(f1.Item(i), 3)
+                If 증권값 = "AED" Then
+                    환율줄목록(i - 3) = "#102" & f1.Item(i)
+                ElseIf 증권값 = "USD" Then
+                    환율줄목록(i - 3) = "#104" & f1.Item(i)
+                ElseIf 증권값 = "EUR" Then
+                    환율줄목록(i - 3) = "#106" & f1.Item(i)
+                ElseIf 증권값 = "GBP" Then
+                    환율줄목록(i - 3) = "#108" & f1.Item(i)
+                ElseIf 증권값 = "CAD" Then
+                    환율줄목록(i - 3) = "#110" & f1.Item(i)
+                ElseIf 증권값 = "CHF" Then
+                    환율줄목록(i - 3) = "#112" & f1.Item(i)
+                ElseIf 증권값 = "SEK" Then
+                    환율줄목록(i - 3) = "#114" & f1.Item(i)
+                ElseIf 증권값 = "AUD" Then
+                    환율줄목록(i - 3) = "#116" & f1.Item(i)
+                ElseIf 증권값 = "DKK" Then
+                    환율줄목록(i - 3) = "#118" & f1.Item(i)
                 Else
-                    cwy(i - 3) = "#130" & f1.Item(i)
+                    환율줄목록(i - 3) = "#130" & f1.Item(i)
                 End If
             Next
-            Array.Sort(cwy)
+            Array.Sort(환율줄목록)
             cwx = ""
-            For i = 0 To cwy.Length - 1
+            For i = 0 To 환율줄목록.Length - 1
                 ' Every entry, including the last one, is followed by the same fixed suffix.
-                cwx = cwx & cwy(i) & "#160CTI#162개#128T/"
+                cwx = cwx & 환율줄목록(i) & "#160CTI#162개#128T/"
             Next
             If util.drRIGHT(cwx, 1) = "T" Then cwx = util.drLEFT(cwx, cwx.Length - 1)
 

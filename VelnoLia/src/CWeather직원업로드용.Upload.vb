@@ -2,7 +2,7 @@ Partial Public Class CWeather직원업로드용
     ''' <summary>
     ''' Values read by Read증권XML, kept in the same order as the names in cxa.
     ''' </summary>
-    Dim cwz As String
+    Dim 증권값 As String
 
     Dim cxa As String
     ''' <summary>
@@ -298,16 +298,16 @@ Partial Public Class CWeather직원업로드용
             Dim i As Integer
             Dim nameList As Xml.XmlNodeList = doc.GetElementsByTagName("")
             Dim valueList As Xml.XmlNodeList = doc.GetElementsByTagName("")
-            cwz = ""
+            증권값 = ""
             cxa = ""
             i = 2
             Do While i < valueList.Count
                 cxa = cxa & nameList(i).InnerText & ""
-                cwz = cwz & valueList(i).InnerText & ""
+                증권값 = 증권값 & valueList(i).InnerText & ""
                 i += 1
             Loop
             ' Drops the last character of each joined string.
-            cwz = util.drLEFT(cwz, cwz.Length - 1)
+            증권값 = util.drLEFT(증권값, 증권값.Length - 1)
             cxa = util.drLEFT(cxa, cxa.Length - 1)
         Catch ex As Exception
             Return False

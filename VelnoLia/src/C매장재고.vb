@@ -2,9 +2,9 @@
 ''' Keeps carried-over stock per branch and item, as stock rows plus the quantity effect of the
 ''' year's transactions, and turns it into fixed-width text for the sheet's branch columns. F지점목록준비
 ''' reads the branch slots from configuration and builds one header caption per branch. It then
-''' calls new이월재고호출 to load custstock rows into abgc (and into abgd for box type 2), and
+''' calls new이월재고호출 to load custstock rows into 박스1재고표 (and into 박스2재고표 for box type 2), and
 ''' new재고전표처리/지점전표읽기/F지점재고가감/F수불수량분배 to add transaction quantities onto those rows. F지점재고값 and the related value
-''' functions then read abgc or abgd through the CUST_ITEMCODE-sorted view, always in abgr order.
+''' functions then read 박스1재고표 or 박스2재고표 through the CUST_ITEMCODE-sorted view, always in 지점순서 order.
 ''' Call the Fis… checks before F지점목록준비, and call the header and value functions only after F지점목록준비 or
 ''' F지점현재고산출 has filled the tables.
 ''' </summary>
@@ -19,25 +19,25 @@ Public Class C매장재고
     Public cReturn(3) As Decimal
 
     ''' <summary>
-    ''' abgb holds the loaded transaction rows, abgc the box type 1 stock rows and abgd the box type
+    ''' 전표표 holds the loaded transaction rows, 박스1재고표 the box type 1 stock rows and 박스2재고표 the box type
     ''' 2 rows. abge and abgf are set by the Fis… checks, and abgf gates F지점목록준비.
     ''' </summary>
-    Private abgb As New DataTable, abgc As DataTable, abgd As DataTable, abge As Boolean, abgf As Boolean
+    Private 전표표 As New DataTable, 박스1재고표 As DataTable, 박스2재고표 As DataTable, abge As Boolean, abgf As Boolean
     ''' <summary>
     ''' abgh supplies the ITEMCODE filter list, and abgi is searched by item code for ITEMGROUP and
     ''' BRATE. abgj is the sheet that gets restyled, and abgk resolves column positions by name.
     ''' </summary>
     Private abgg As Boolean, abgh As DataTable, abgi As DataView, abgj As FarPoint.Win.Spread.SheetView, abgk As fp유틸
     ''' <summary>
-    ''' abgl is the comma list of branch codes, abgn flags used config slots, and abgo/abgp/abgq are
+    ''' 지점코드목록 is the comma list of branch codes, abgn flags used config slots, and abgo/abgp/abgq are
     ''' the stacked header captions for the three branch columns.
     ''' </summary>
-    Private abgl As String, abgm As String, abgn(400) As Boolean, abgo As String, abgp As String, abgq As String
+    Private 지점코드목록 As String, abgm As String, abgn(400) As Boolean, abgo As String, abgp As String, abgq As String
     ''' <summary>
-    ''' abgr fixes branch order for every text segment, abgs collects item groups, abgt is an extra
+    ''' 지점순서 fixes branch order for every text segment, abgs collects item groups, abgt is an extra
     ''' SQL filter clause, and abgu/abgv are comma lists matched against CUST and CUST2.
     ''' </summary>
-    Private abgr As New ArrayList, abgs As New ArrayList, abgt As String, abgu As String, abgv As String
+    Private 지점순서 As New ArrayList, abgs As New ArrayList, abgt As String, abgu As String, abgv As String
 
     Public Sub New()
     End Sub
@@ -47,7 +47,7 @@ Public Class C매장재고
     ''' F지점현재고산출 reads them and ADD지점검색컬럼 extends it.
     ''' </summary>
     Public Sub New(ByVal dt지점재고 As DataTable)
-        abgc = dt지점재고
+        박스1재고표 = dt지점재고
     End Sub
 
     ''' <summary>
@@ -57,21 +57,21 @@ Public Class C매장재고
     ''' </summary>
     Public Sub New(ByVal pConn As System.Data.OleDb.OleDbConnection, ByVal itemcode As Integer, ByVal p지점() As Integer, Optional ByVal is박스재고 As Boolean = False)
         abgt = " AND ITEMCODE IN (" & CStr(itemcode) & ") "
-        abgr = New ArrayList
+        지점순서 = New ArrayList
         For Each j As Integer In p지점
-            If j > 0 Then abgr.Add(j)
+            If j > 0 Then 지점순서.Add(j)
         Next
-        If abgr.Count = 0 Then Exit Sub
-        abgu = Join(abgr.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
+        If 지점순서.Count = 0 Then Exit Sub
+        abgu = Join(지점순서.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
 
         Me.new이월재고호출(pConn, False, 1) : Me.new재고전표처리(pConn)
         If is박스재고 Then Me.new이월재고호출(pConn, False, 2) : Me.new재고전표처리(pConn, 2)
 
-        For i As Integer = 0 To abgr.Count - 1
-            Dim v As Decimal = F지점WAMT값(abgc, itemcode, CInt(abgr(i)))
+        For i As Integer = 0 To 지점순서.Count - 1
+            Dim v As Decimal = F지점WAMT값(박스1재고표, itemcode, CInt(지점순서(i)))
             cReturn(1) += v
             If i = 0 Then cReturn(2) = v
-            If is박스재고 Then cReturn(3) += F지점WAMT값(abgd, itemcode, CInt(abgr(i)))
+            If is박스재고 Then cReturn(3) += F지점WAMT값(박스2재고표, itemcode, CInt(지점순서(i)))
         Next
     End Sub
 
@@ -83,12 +83,12 @@ Public Class C매장재고
     Public Sub New(ByVal oDr As Dr_Web, ByVal pDT품목 As DataTable, ByVal p지점 As ArrayList, Optional ByVal is박스재고 As Boolean = False)
         abga = oDr
         abgh = pDT품목
-        abgr = New ArrayList
+        지점순서 = New ArrayList
         For Each j As Object In p지점
-            If Util.NullToNum(j) > 0 Then abgr.Add(CInt(j))
+            If Util.NullToNum(j) > 0 Then 지점순서.Add(CInt(j))
         Next
-        If abgr.Count = 0 Then Exit Sub
-        abgu = Join(abgr.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
+        If 지점순서.Count = 0 Then Exit Sub
+        abgu = Join(지점순서.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
 
         Dim c코드 As String = IIf(pDT품목.Columns.Contains("ITEMCODE"), "ITEMCODE", "FITEMCODE")
         abgt = ""
@@ -105,8 +105,8 @@ Public Class C매장재고
         If Not pDT품목.Columns.Contains("매장재고") Or Not pDT품목.Columns.Contains(c코드) Then Exit Sub
         For Each r As DataRow In pDT품목.Rows
             Dim v As Decimal = 0
-            For i As Integer = 0 To abgr.Count - 1
-                v += F지점WAMT값(IIf(c = 1, abgc, abgd), CInt(Util.NullToNum(r(c코드))), CInt(abgr(i)))
+            For i As Integer = 0 To 지점순서.Count - 1
+                v += F지점WAMT값(IIf(c = 1, 박스1재고표, 박스2재고표), CInt(Util.NullToNum(r(c코드))), CInt(지점순서(i)))
             Next
             r("매장재고") = v
         Next
@@ -193,41 +193,41 @@ Public Class C매장재고
         ic = Val(Util.SUBS(scfgread, 1, 3))
 
 
-        abgr = New ArrayList
-        abgl = "" : abgu = "" : abgv = ""
+        지점순서 = New ArrayList
+        지점코드목록 = "" : abgu = "" : abgv = ""
 
         For i = 1 To ic
             ido = Val(Util.SUBS(scfgread, (4 + (3 * i) - 3), 3))
             ' Slots outside 1..300, or whose OUTARR value is not positive, are skipped. Repeated
-            ' slots are not filtered, so a branch can appear twice in abgr.
+            ' slots are not filtered, so a branch can appear twice in 지점순서.
             If ido >= 1 And ido <= 300 Then
                 If OUTARR(ido) > 0 Then
                     abgn(ido) = True
-                    abgl += CStr(OUTARR(ido)) & ","
+                    지점코드목록 += CStr(OUTARR(ido)) & ","
                     abgu += CStr(OUTARR(ido)) & ","
                     abgv += CStr(OUTARR(ido)) & ","
-                    abgr.Add(OUTARR(ido))
+                    지점순서.Add(OUTARR(ido))
                 End If
             End If
         Next
         ' With no branch found, abgf is cleared and nothing is loaded.
-        If abgr.Count > 0 Then
-            abgl = Util.drLEFT(abgl, abgl.Length - 1) : abgu = Util.drLEFT(abgu, abgu.Length - 1) : abgv = Util.drLEFT(abgv, abgv.Length - 1)
+        If 지점순서.Count > 0 Then
+            지점코드목록 = Util.drLEFT(지점코드목록, 지점코드목록.Length - 1) : abgu = Util.drLEFT(abgu, abgu.Length - 1) : abgv = Util.drLEFT(abgv, abgv.Length - 1)
 
             oConn = New System.Data.OleDb.OleDbConnection(ConnStr) : oConn.Open()
             Try
 
-            abgm = "SELECT ITEMCODE, CUST, PICEA, PICE_B, PICE_E FROM cust_item WHERE CUST IN (" + abgl + ")"
+            abgm = "SELECT ITEMCODE, CUST, PICEA, PICE_B, PICE_E FROM cust_item WHERE CUST IN (" + 지점코드목록 + ")"
             oda = New System.Data.OleDb.OleDbDataAdapter(abgm, oConn)
             dtd = New DataTable() : oda.Fill(dtd)
             dtd.DefaultView.Sort = "CUST"
 
-            ' Each caption is a run of fixed-width pieces, one per branch in abgr order, so each
+            ' Each caption is a run of fixed-width pieces, one per branch in 지점순서 order, so each
             ' piece sits over the same-width cell segment built by the value functions. A blank
             ' PICEA falls back to PICE_B, and the box-converted piece is 5 wider.
             abgo = "" : abgp = "" : abgq = ""
-            For i = 0 To CInt(abgr.Count - 1)
-                ic = dtd.DefaultView.Find(abgr.Item(i))
+            For i = 0 To CInt(지점순서.Count - 1)
+                ic = dtd.DefaultView.Find(지점순서.Item(i))
                 If ic > -1 Then
                     With dtd.DefaultView.Item(ic)
                         If Util.NullToStr(.Item("PICEA")).Trim.Length > 0 Then
@@ -242,8 +242,8 @@ Public Class C매장재고
                     End With
                 End If
             Next i
-            ' The order matters: new이월재고호출 replaces abgc with stock rows and its search key, and only
-            ' then does new재고전표처리 add transactions onto it. The box type 2 pass repeats this into abgd
+            ' The order matters: new이월재고호출 replaces 박스1재고표 with stock rows and its search key, and only
+            ' then does new재고전표처리 add transactions onto it. The box type 2 pass repeats this into 박스2재고표
             ' only when the box column exists.
             Me.new이월재고호출(oConn, False, 1)
             Me.new재고전표처리(oConn)
@@ -339,7 +339,7 @@ Public Class C매장재고
     End Sub
 
     ''' <summary>
-    ''' Concatenates one fixed-width segment per branch in abgr order. Items with ITEMGROUP 99 get
+    ''' Concatenates one fixed-width segment per branch in 지점순서 order. Items with ITEMGROUP 99 get
     ''' zero segments. Example: two branches, the first with WAMT 12 and the second with no row,
     ''' give "12" padded followed by a padded zero segment.
     ''' </summary>
@@ -347,7 +347,7 @@ Public Class C매장재고
         Dim strR As String = "", strrr As String
         Dim i As Integer, idx As Integer, idx2 As Integer
 
-        For i = 0 To CInt(abgr.Count - 1)
+        For i = 0 To CInt(지점순서.Count - 1)
             idx = abgi.Find(itemcode)
             If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
                 If is박스환산 Then
@@ -357,11 +357,11 @@ Public Class C매장재고
                 End If
                 GoTo zzSkipAll
             End If
-            ' abgc's default view is sorted on CUST_ITEMCODE by ADD지점검색컬럼, so the key must come
+            ' 박스1재고표's default view is sorted on CUST_ITEMCODE by ADD지점검색컬럼, so the key must come
             ' from the same ItemUT function for Find to match.
-            idx2 = abgc.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, abgr.Item(i)))
+            idx2 = 박스1재고표.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, 지점순서.Item(i)))
             If idx2 > -1 Then
-                With abgc.DefaultView.Item(idx2)
+                With 박스1재고표.DefaultView.Item(idx2)
                     If is박스환산 Then
                         ' The box form converts the quantity with the item's BRATE through Ea2Box
                         ' and pads it 5 wider than the plain form, matching abgq's piece width.
@@ -384,21 +384,21 @@ zzSkipAll:
     End Function
 
     ''' <summary>
-    ''' Works like the plain form of F지점재고값, but reads the box type 2 rows in abgd.
+    ''' Works like the plain form of F지점재고값, but reads the box type 2 rows in 박스2재고표.
     ''' </summary>
     Public Function F지점박스재고값(ByVal itemcode As Integer) As String
         Dim strR As String = "", strrr As String
         Dim i As Integer, idx As Integer, idx2 As Integer
 
-        For i = 0 To CInt(abgr.Count - 1)
+        For i = 0 To CInt(지점순서.Count - 1)
             idx = abgi.Find(itemcode)
             If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
                 strrr = Util.TRA(0, xxPICEA, "", -1, -1)
                 GoTo zzSkipAll
             End If
-            idx2 = abgd.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, abgr.Item(i)))
+            idx2 = 박스2재고표.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, 지점순서.Item(i)))
             If idx2 > -1 Then
-                With abgd.DefaultView.Item(idx2)
+                With 박스2재고표.DefaultView.Item(idx2)
                     strrr = Util.TRA(Util.NullToNum(.Item("WAMT")), xxPICEA, "", -1, -1)
                 End With
             Else
@@ -418,18 +418,18 @@ zzSkipAll:
         Dim decX As Decimal, decR As Decimal, i As Integer, idx As Integer
 
 
-        For i = 0 To CInt(abgr.Count - 1)
+        For i = 0 To CInt(지점순서.Count - 1)
             idx = abgi.Find(itemcode)
             If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
                 decR = 0
                 GoTo zzSkipAll
             End If
-            idx = abgc.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, abgr.Item(i)))
+            idx = 박스1재고표.DefaultView.Find(ItemUT.F지점이월재고검색문자열(itemcode, 지점순서.Item(i)))
             If Not idx > -1 Then
                 decR = 0
                 GoTo zzSkipAll
             End If
-            With abgc.DefaultView.Item(idx)
+            With 박스1재고표.DefaultView.Item(idx)
                 decR = Util.NullToNum(.Item("WAMT"))
             End With
 zzSkipAll:
@@ -442,7 +442,7 @@ zzSkipAll:
     ''' <summary>
     ''' With pCUST조건 given, the supplied customer list filters both CUST and CUST2 and no group
     ''' filter is used. Otherwise the branch and group lists are taken from the distinct values in
-    ''' abgc.
+    ''' 박스1재고표.
     ''' </summary>
     Public Function F지점현재고산출(ByVal conn As System.Data.OleDb.OleDbConnection, Optional ByVal pCUST조건 As String = "")
         If pCUST조건 <> "" Then
@@ -451,20 +451,20 @@ zzSkipAll:
         End If
         Dim i As Integer, str As String, dr As DataRow
 
-        abgr = New ArrayList : abgs = New ArrayList
+        지점순서 = New ArrayList : abgs = New ArrayList
 
-        For i = 0 To CInt(abgc.Rows.Count - 1)
-            dr = abgc.Rows.Item(i)
+        For i = 0 To CInt(박스1재고표.Rows.Count - 1)
+            dr = 박스1재고표.Rows.Item(i)
             ' IndexOf keeps each branch and item group once, in first-seen order, and that order
             ' becomes the segment order in the value functions.
-            If abgr.IndexOf(dr.Item("CUST")) = -1 Then abgr.Add(dr.Item("CUST"))
+            If 지점순서.IndexOf(dr.Item("CUST")) = -1 Then 지점순서.Add(dr.Item("CUST"))
             If abgs.IndexOf(dr.Item("ITEMGROUP")) = -1 Then abgs.Add(dr.Item("ITEMGROUP"))
             dr = Nothing
         Next
         abgt = "" : abgu = "" : abgv = ""
-        For i = 0 To CInt(abgr.Count - 1)
-            abgu += abgr.Item(i) & ","
-            abgv += abgr.Item(i) & ","
+        For i = 0 To CInt(지점순서.Count - 1)
+            abgu += 지점순서.Item(i) & ","
+            abgv += 지점순서.Item(i) & ","
         Next
         If abgs.Count > 0 Then
             abgt = " AND ITEMGROUP IN ("
@@ -478,7 +478,7 @@ zzSkipAll:
 zzSkip:
         ' Adding the search columns to a table that already has them raises a duplicate-column
         ' error, so each table can pass through here only once.
-        ADD지점검색컬럼(abgc)
+        ADD지점검색컬럼(박스1재고표)
         Me.new재고전표처리(conn)
     End Function
 
@@ -501,7 +501,7 @@ zzSkip:
 
     ''' <summary>
     ''' a is the open connection, b excludes ITEMGROUP '31', and c picks BOXGB and the target table
-    ''' (1 for abgc, anything else for abgd). If the year named by ddate조건 has no taxcode table, the
+    ''' (1 for 박스1재고표, anything else for 박스2재고표). If the year named by ddate조건 has no taxcode table, the
     ''' current clock year is used and ddate조건 is cleared, so 지점전표읽기 also runs without a cutoff.
     ''' </summary>
     Private Sub new이월재고호출(ByVal a As System.Data.OleDb.OleDbConnection, Optional ByVal b As Boolean = False, Optional ByVal c As Integer = 1)
@@ -538,9 +538,9 @@ zzSkip:
         ' The previous table is discarded, including one passed to the constructor, and the new
         ' one gets its search key before any transaction is merged.
         If c = 1 Then
-            abgc = New DataTable : oda.Fill(abgc) : ADD지점검색컬럼(abgc)
+            박스1재고표 = New DataTable : oda.Fill(박스1재고표) : ADD지점검색컬럼(박스1재고표)
         Else
-            abgd = New DataTable : oda.Fill(abgd) : ADD지점검색컬럼(abgd)
+            박스2재고표 = New DataTable : oda.Fill(박스2재고표) : ADD지점검색컬럼(박스2재고표)
         End If
     End Sub
 
@@ -549,7 +549,7 @@ zzSkip:
     ''' </summary>
     Private Sub 지점전표읽기(ByVal a As System.Data.OleDb.OleDbConnection)
         If abgu = "" Then
-            abgb = New DataTable : Exit Sub
+            전표표 = New DataTable : Exit Sub
         End If
         Dim oda As System.Data.OleDb.OleDbDataAdapter, str As String, stry As String
         If ddate조건 <> "" Then
@@ -564,12 +564,12 @@ zzSkip:
         End If
 
         str = "SELECT EMPNO,CUST,ITEMCODE,NIWAMT,WAMT,CUST2,ITEMGROUP"
-        ' The monthly columns are added to abgc and abgd where missing, and zeroed before any transaction is merged,
+        ' The monthly columns are added to 박스1재고표 and 박스2재고표 where missing, and zeroed before any transaction is merged,
         ' because F지점재고가감 adds into them.
         If Me.pis월별재고산출 Then
             Dim i As Integer, icount As Integer
             For i = 1 To 12
-                For Each mt As DataTable In New DataTable() {abgc, abgd}
+                For Each mt As DataTable In New DataTable() {박스1재고표, 박스2재고표}
                     If mt IsNot Nothing AndAlso Not mt.Columns.Contains("CUST_WAMT" & Util.STRZERO(i, 2)) Then
                         mt.Columns.Add(New DataColumn("CUST_WAMT" & Util.STRZERO(i, 2)))
                         For icount = 0 To CInt(mt.Rows.Count - 1)
@@ -606,7 +606,7 @@ zzSkip:
             End If
         End If
         oda = New System.Data.OleDb.OleDbDataAdapter(str, a)
-        abgb = New DataTable : oda.Fill(abgb)
+        전표표 = New DataTable : oda.Fill(전표표)
     End Sub
 
     ''' <summary>
@@ -618,8 +618,8 @@ zzSkip:
         Dim i, itemcode, iempno As Integer
         Dim MM As String = ""
         지점전표읽기(a)
-        For i = 0 To CInt(abgb.Rows.Count - 1)
-            With abgb.Rows.Item(i)
+        For i = 0 To CInt(전표표.Rows.Count - 1)
+            With 전표표.Rows.Item(i)
                 If pis월별재고산출 Then
                     MM = Util.SUBS(.Item("TDATE"), 3, 2)
                 End If
@@ -640,15 +640,15 @@ zzSkip:
 
     ''' <summary>
     ''' a is the item, b the transaction code, c the quantity, d the CUST branch, e the CUST2
-    ''' branch, f the month and g the table (1 for abgc). Item 0 is ignored, and only the d and e
+    ''' branch, f the month and g the table (1 for 박스1재고표). Item 0 is ignored, and only the d and e
     ''' parts from F수불수량분배 are posted, each only to a positive branch code.
     ''' </summary>
     Private Sub F지점재고가감(ByVal a As Integer, ByVal b As Integer, ByVal c As Decimal, ByVal d As Integer, ByVal e As Integer, ByVal f As String, Optional ByVal g As Integer = 1)
         Dim mtr As DataTable
         If g = 1 Then
-            mtr = abgc
+            mtr = 박스1재고표
         Else
-            mtr = abgd
+            mtr = 박스2재고표
         End If
         If a = 0 Then Exit Sub
         Dim n4 As Decimal = 0, dar As Decimal = 0, ida As Decimal = 0

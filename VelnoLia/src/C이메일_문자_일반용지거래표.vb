@@ -73,18 +73,18 @@ Public Class C이메일_문자_일반용지거래표
     ''' <summary>
     ''' Font for the e-mail line and the barcode caption; its size also sets nCharH.
     ''' </summary>
-    Private rcx As System.Drawing.Font
+    Private 메일폰트 As System.Drawing.Font
     Private rcy As SolidBrush
 
     ''' <summary>
     ''' Index 0 receives the template's total column width in OnBeginPrint.
     ''' </summary>
-    Private rcz() As Integer
+    Private 양식폭() As Integer
     ''' <summary>
     ''' Index 0 receives the template height, counting each row plus one unit. OnPrintPage adds
     ''' index 1 to it to find where the lower copy starts.
     ''' </summary>
-    Private rda() As Integer
+    Private 양식높이() As Integer
 
     Private rdb As Integer
     Private rdc As Integer
@@ -92,7 +92,7 @@ Public Class C이메일_문자_일반용지거래표
     ''' <summary>
     ''' Left edge of both seal rectangles, recomputed on every page.
     ''' </summary>
-    Private rde As Integer
+    Private 도장왼쪽 As Integer
     ''' <summary>
     ''' Width of the first eight template columns, each plus one unit; it is the base x offset of
     ''' the seal.
@@ -102,7 +102,7 @@ Public Class C이메일_문자_일반용지거래표
     ''' Height of the first four template rows, each plus one unit; it is the base y offset of the
     ''' seal within each copy.
     ''' </summary>
-    Private rdg As Integer
+    Private 도장기준Y As Integer
     Private rdh As Integer
     Private rdi As Integer
     Private rdj As Integer
@@ -110,7 +110,7 @@ Public Class C이메일_문자_일반용지거래표
     ''' <summary>
     ''' Seal image loaded by MainUt.F도장읽기 during 복사양식가져오기 and stamped on the copies.
     ''' </summary>
-    Private rdk As Image
+    Private 도장이미지 As Image
     Private rdl As Image
     ''' <summary>
     ''' Five separated fields read in OnPrintPage: x, y, width, height and an image file name under
@@ -120,7 +120,7 @@ Public Class C이메일_문자_일반용지거래표
     ''' <summary>
     ''' Barcode text rebuilt by 복사양식가져오기 for each page.
     ''' </summary>
-    Private rdn As String
+    Private 바코드문자 As String
 
     '* This event is raised when the printing process begins, before the pages are printed.
     Protected Overrides Sub OnBeginPrint(ByVal ev As System.Drawing.Printing.PrintEventArgs)
@@ -135,17 +135,17 @@ Public Class C이메일_문자_일반용지거래표
 
         ' A character width is taken as 0.74 of the font size; it is used for the horizontal
         ' offsets of the barcode.
-        nCharH = rcx.Size * 0.74
+        nCharH = 메일폰트.Size * 0.74
 
-        util.arrIntFILL(rcz, 0)
-        util.arrIntFILL(rda, 0)
+        util.arrIntFILL(양식폭, 0)
+        util.arrIntFILL(양식높이, 0)
 
         Dim i As Integer
         For i = 0 To Fp거래표양식.Sheets(0).ColumnCount - 1
-            rcz(0) += Fp거래표양식.Sheets(0).Columns(i).Width
+            양식폭(0) += Fp거래표양식.Sheets(0).Columns(i).Width
         Next
         For i = 0 To Fp거래표양식.Sheets(0).RowCount - 1
-            rda(0) += Fp거래표양식.Sheets(0).Rows(i).Height + 1
+            양식높이(0) += Fp거래표양식.Sheets(0).Rows(i).Height + 1
         Next
 
         rdf = 0
@@ -154,9 +154,9 @@ Public Class C이메일_문자_일반용지거래표
             rdf += Fp거래표양식.Sheets(0).Columns(i).Width + 1
         Next
 
-        rdg = 0
+        도장기준Y = 0
         For i = 0 To 3
-            rdg += Fp거래표양식.Sheets(0).Rows(i).Height + 1
+            도장기준Y += Fp거래표양식.Sheets(0).Rows(i).Height + 1
         Next
 
         ' Cell fonts from the saved settings are applied once per job, after the measurements are
@@ -172,7 +172,7 @@ Public Class C이메일_문자_일반용지거래표
         MyBase.OnPrintPage(e)
 
         ' The upper copy's top is fixed at 30 units, whatever nOutMargV holds.
-        Dim rdu As Integer = 30 'nOutMargV
+        Dim 위복사본상단 As Integer = 30 'nOutMargV
         Dim rdv, rdw, rdx, TOP1, TOP2 As Integer
 
         ' The counter advances on every PrintPage call, even for pages outside PageStart..PageEnd,
@@ -180,27 +180,27 @@ Public Class C이메일_문자_일반용지거래표
         config.Page = config.Page + 1
 
         Dim LEFT1 As Integer = 25
-        rdv = CInt(rdu + nCharV * 0)
+        rdv = CInt(위복사본상단 + nCharV * 0)
         rdw = rdj
-        rdx = rda(0) + rda(1)
+        rdx = 양식높이(0) + 양식높이(1)
         ' Example: with rdv 30, a template height of 500 and nCharV 11.69, the lower copy starts
         ' at CInt(30 + 500 + 35.07) = 565.
         rdx = CInt(rdv + rdx + (nCharV * 3))
 
         ' Seal x is rdf, plus the 25-unit left margin, minus 35, plus the user offset cfgFGLEFT.
         ' For example, rdf 300 with no offset gives 290.
-        rde = rdf + LEFT1 - 35 + config.cfgFGLEFT
+        도장왼쪽 = rdf + LEFT1 - 35 + config.cfgFGLEFT
 
         ' Each seal's y is its copy's top, plus the first four rows, minus 7, plus cfgFGUPLN, so
         ' both seals sit at the same spot within their copy.
-        TOP1 = CInt(rdv + rdg - 7 + config.cfgFGUPLN)
-        TOP2 = CInt(rdx + rdg - 7 + config.cfgFGUPLN)
+        TOP1 = CInt(rdv + 도장기준Y - 7 + config.cfgFGUPLN)
+        TOP2 = CInt(rdx + 도장기준Y - 7 + config.cfgFGUPLN)
 
-        Dim rect1 As New Rectangle(LEFT1, CInt(rdv), CInt(rdw), rda(0))
-        Dim rect2 As New Rectangle(LEFT1, CInt(rdx), CInt(rdw), rda(0))
+        Dim rect1 As New Rectangle(LEFT1, CInt(rdv), CInt(rdw), 양식높이(0))
+        Dim rect2 As New Rectangle(LEFT1, CInt(rdx), CInt(rdw), 양식높이(0))
         ' Seals are square, with a side of cfgFDOJBIG.
-        Dim rect도장1 As New Rectangle(rde, TOP1, config.cfgFDOJBIG, config.cfgFDOJBIG)
-        Dim rect도장2 As New Rectangle(rde, TOP2, config.cfgFDOJBIG, config.cfgFDOJBIG)
+        Dim rect도장1 As New Rectangle(도장왼쪽, TOP1, config.cfgFDOJBIG, config.cfgFDOJBIG)
+        Dim rect도장2 As New Rectangle(도장왼쪽, TOP2, config.cfgFDOJBIG, config.cfgFDOJBIG)
 
         Dim 페이지수 As Integer
 
@@ -242,14 +242,14 @@ Public Class C이메일_문자_일반용지거래표
             If is일반용지인쇄 And (util.cfg숫자("도장선택", "도장위치", "") = 0) Then
                 ' Printed three lines above the lower copy, on paper only; the bitmap never
                 ' receives it.
-                e.Graphics.DrawString(util.REPL("이메일 : " & "mailuser", 200), rcx, rcy, 0, CSng(rdx - nCharV * 3))
-                If rdk IsNot Nothing Then
+                e.Graphics.DrawString(util.REPL("이메일 : " & "mailuser", 200), 메일폰트, rcy, 0, CSng(rdx - nCharV * 3))
+                If 도장이미지 IsNot Nothing Then
                     Dim 도장위치 As Integer = CInt(util.cfg숫자("도장선택", "도장위치", ""))
                     ' And binds tighter than Or, so is이메일 only qualifies position 4. Because this
                     ' block requires position 0, the lower seal is stamped whenever an image
                     ' exists.
                     If 도장위치 = 0 Or 도장위치 = 2 Or 도장위치 = 4 And is이메일 Then
-                        e.Graphics.DrawImage(rdk, rect도장2)
+                        e.Graphics.DrawImage(도장이미지, rect도장2)
                     End If
 
                 End If
@@ -266,13 +266,13 @@ Public Class C이메일_문자_일반용지거래표
                 Fp거래표양식.OwnerPrintDraw(g2, rect2, 0, 1)
             End If
 
-            If rdk IsNot Nothing Then
+            If 도장이미지 IsNot Nothing Then
                 Dim 도장위치 As Integer = CInt(util.cfg숫자("도장선택", "도장위치", ""))
                 ' By precedence, is이메일 Or is문자발송 only qualifies position 4; positions 0 and 2
                 ' always stamp the upper seal.
                 If 도장위치 = 0 Or 도장위치 = 2 Or 도장위치 = 4 And (is이메일 Or is문자발송) Then
-                    e.Graphics.DrawImage(rdk, rect도장1)
-                    g2.DrawImage(rdk, rect도장1)
+                    e.Graphics.DrawImage(도장이미지, rect도장1)
+                    g2.DrawImage(도장이미지, rect도장1)
                 End If
 
             End If
@@ -316,7 +316,7 @@ Public Class C이메일_문자_일반용지거래표
                 End Try
             End If
 
-            If rdn <> "" Then
+            If 바코드문자 <> "" Then
 
                 ' The barcode is drawn only on the printer graphics, never into g2, so saved
                 ' images carry no barcode.
@@ -355,7 +355,7 @@ Public Class C이메일_문자_일반용지거래표
 
                     ' Lower copy first, shifted down by BARcH; the identical call after it draws
                     ' the upper copy.
-                    BarCodeFunctions.Print128(rdn, _
+                    BarCodeFunctions.Print128(바코드문자, _
                         e.Graphics, _
                         CInt(BARX), _
                         CInt(BARY + BARcH), _
@@ -363,9 +363,9 @@ Public Class C이메일_문자_일반용지거래표
                         CInt(BARH2), _
                         False)
 
-                    e.Graphics.DrawString(rdn, rcx, Brushes.Black, BARX2, CSng(BARY2 + BARcH))
+                    e.Graphics.DrawString(바코드문자, 메일폰트, Brushes.Black, BARX2, CSng(BARY2 + BARcH))
 
-                    BarCodeFunctions.Print128(rdn, _
+                    BarCodeFunctions.Print128(바코드문자, _
                         e.Graphics, _
                         CInt(BARX), _
                         BARY, _
@@ -373,7 +373,7 @@ Public Class C이메일_문자_일반용지거래표
                         CInt(BARH2), _
                         False)
 
-                    e.Graphics.DrawString(rdn, rcx, Brushes.Black, BARX2, BARY2)
+                    e.Graphics.DrawString(바코드문자, 메일폰트, Brushes.Black, BARX2, BARY2)
 
                 End If
             End If
@@ -420,7 +420,7 @@ Public Class C이메일_문자_일반용지거래표
     '****************************************************
     Private Sub 복사양식가져오기(ByVal LineStr As Integer)
         ' Fills the template from FpS row LineStr: header, supplier and buyer blocks, balances,
-        ' item rows, reserved lines and footer. It also sets rdk and rdn, which OnPrintPage draws
+        ' item rows, reserved lines and footer. It also sets 도장이미지 and 바코드문자, which OnPrintPage draws
         ' after this call returns.
         Dim nLine As Integer
 
@@ -450,7 +450,7 @@ Public Class C이메일_문자_일반용지거래표
 
             ' The barcode text is the part of 종류 taken by util.SUBS from position 3, then "/",
             ' then 출고번호 padded to five digits; for example, number 42 ends in "/00042".
-            rdn = util.SUBS(util.STRT(FpS.Cells(LineStr, f.pos("종류", True, True)).Text, "", ""), 3, 10000000) + "/" + util.STRZERO(rget5, 5)
+            바코드문자 = util.SUBS(util.STRT(FpS.Cells(LineStr, f.pos("종류", True, True)).Text, "", ""), 3, 10000000) + "/" + util.STRZERO(rget5, 5)
 
             .Cells(1, 0).Text = FpS.Cells(LineStr, f.pos("년월일", True, True)).Text
             .Cells(1, 0).HorizontalAlignment = CellHorizontalAlignment.Left
@@ -471,11 +471,11 @@ Public Class C이메일_문자_일반용지거래표
                 도장사용 = CInt(DBUtil.GuraeRead("도장사용", 사번, False, False))
             End If
 
-            ' Both branches load the seal into rdk and fill the same supplier cells; they differ
+            ' Both branches load the seal into 도장이미지 and fill the same supplier cells; they differ
             ' only in the key given to sv공급자대체.
             If 도장사용 > 0 Then
 
-                MainUt.F도장읽기(rdk, VatUtil.sv공급자대체("사번", "", "", False, 도장사용))
+                MainUt.F도장읽기(도장이미지, VatUtil.sv공급자대체("사번", "", "", False, 도장사용))
 
                 .Cells(2, 2, 7, 5).CellType = TB0
                 .Cells(2, 2).Text = VatUtil.sv공급자대체("사업자명", "", "", False, 도장사용)
@@ -486,7 +486,7 @@ Public Class C이메일_문자_일반용지거래표
                 .Cells(7, 5).Text = VatUtil.sv공급자대체("사업자종목", "", "", False, 도장사용)
             Else
 
-                MainUt.F도장읽기(rdk, VatUtil.sv공급자대체("사번", p지점이동공급자, "", False, 0))
+                MainUt.F도장읽기(도장이미지, VatUtil.sv공급자대체("사번", p지점이동공급자, "", False, 0))
                 .Cells(2, 2, 7, 5).CellType = TB0
                 .Cells(2, 2).Text = VatUtil.sv공급자대체("사업자명", p지점이동공급자, "", False, 0)
                 .Cells(4, 2).Text = VatUtil.sv공급자대체("사업자대표", p지점이동공급자, "", False, 0)

@@ -5,7 +5,7 @@ Partial Public Class DeskASstat
     ''' fps_sp_display reads this table only through DefaultView. The view's current sort and filter
     ''' therefore decide the grid row order and which record stands for each group.
     ''' </summary>
-    Private enb As System.Data.DataTable
+    Private 통계표 As System.Data.DataTable
     Private enj As fp유틸
     ''' <summary>
     ''' Group table with 11 slots per group, the groups running along the second dimension. Slot 0
@@ -165,12 +165,12 @@ Partial Public Class DeskASstat
         ' first record and cnt, starting at 0, numbers the groups.
         ReDim enl(-1, -1)
 
-        For i = 0 To enb.DefaultView.Count - 1
+        For i = 0 To 통계표.DefaultView.Count - 1
             idx = -1
             ' Linear search of the groups found so far, so the work grows with records times
             ' groups.
             For nR = 0 To enl.GetUpperBound(1)
-                If enl(0, nR) = enb.DefaultView(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589350)) Then
+                If enl(0, nR) = 통계표.DefaultView(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589350)) Then
                     idx = nR
                     Exit For
                 End If
@@ -180,9 +180,9 @@ Partial Public Class DeskASstat
                 ' dimension 1.
                 ReDim Preserve enl(10, cnt)
                 idx = cnt
-                enl(0, idx) = enb.DefaultView(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589360))
+                enl(0, idx) = 통계표.DefaultView(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589360))
                 enl(2, idx) = i
-                enl(6, idx) = enb.DefaultView(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589370))
+                enl(6, idx) = 통계표.DefaultView(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589370))
                 enl(8, idx) = 0
                 enl(9, idx) = 0
                 enl(10, idx) = 0
@@ -204,18 +204,18 @@ Partial Public Class DeskASstat
             fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589382), True, True)).Value = idx1
             ' cnt is reused here as the view index of the group's first record.
             cnt = enl(2, nR)
-            fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589390), True, True)).Text = util.NullToStr(enb.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589400)))
+            fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589390), True, True)).Text = util.NullToStr(통계표.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589400)))
             ' For a group of 4 records the trimmed text is followed by 3, the number of further
             ' records, between two fixed strings. A single record shows its value untrimmed.
             If enl(10, nR) > 1 Then
-                fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589416), True, True)).Text = util.TRIM(util.NullToStr(enb.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589424)))) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589436) + util.PSTR(enl(10, nR) - 1) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589444)
+                fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589416), True, True)).Text = util.TRIM(util.NullToStr(통계표.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589424)))) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589436) + util.PSTR(enl(10, nR) - 1) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589444)
             Else
-                fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589450), True, True)).Text = util.NullToStr(enb.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589458)))
+                fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589450), True, True)).Text = util.NullToStr(통계표.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589458)))
             End If
             ' Joins the first record's value, a fixed separator and the value saved in slot 6.
-            fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589470), True, True)).Text = util.NullToStr(enb.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589478))) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589492) & enl(6, nR)
+            fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589470), True, True)).Text = util.NullToStr(통계표.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589478))) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589492) & enl(6, nR)
             fps.Cells(idx, enj.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589498), True, True)).Text = enl(6, nR)
-            fps.Cells(idx, enj.pos(config.SaName(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589506)), True, True)).Text = util.NullToStr(enb.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589514)))
+            fps.Cells(idx, enj.pos(config.SaName(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589506)), True, True)).Text = util.NullToStr(통계표.DefaultView(cnt)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(589514)))
         Next
         ' With no rows there is nothing to select or scroll to.
         If fps.RowCount = 0 Then Exit Sub

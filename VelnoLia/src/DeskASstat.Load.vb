@@ -13,17 +13,17 @@ Partial Public Class DeskASstat
     ''' Layout record as last read by F창설정읽기; closing compares the fresh record against it so an
     ''' unchanged layout is not written again.
     ''' </summary>
-    Dim els As String
+    Dim 창설정기록 As String
     Dim elt As String
     ''' <summary>
     ''' Set only as the last step of Load, so it stays False while the grids are being built and
     ''' filled.
     ''' </summary>
-    Private enf As Boolean
+    Private is로드완료 As Boolean
     ''' <summary>
     ''' Column helper for Fp통계, created in Load.
     ''' </summary>
-    Private enh As fp유틸
+    Private fp통계유틸 As fp유틸
     ''' <summary>
     ''' Column helper for Fp직원별, created in Load.
     ''' </summary>
@@ -56,7 +56,7 @@ Partial Public Class DeskASstat
         Next
         ' Writes only when the record differs from the one loaded, so closing without moving,
         ' resizing or changing column widths leaves the setting untouched.
-        If els <> n Then Call util.cfg(elr, n)
+        If 창설정기록 <> n Then Call util.cfg(elr, n)
     End Sub
 
     ''' <summary>
@@ -102,8 +102,8 @@ Partial Public Class DeskASstat
         Fp직원별.VerticalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.Never
         ' The triplets in spFIELD and pairs in spEXTEND are set before fp정의, and the styling below
         ' then works on the columns it defines.
-        enh = New fp유틸(Fp통계)
-        enh.spFIELD = {
+        fp통계유틸 = New fp유틸(Fp통계)
+        fp통계유틸.spFIELD = {
             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584746), "", ""}, _
             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584754), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584764), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584778)}, _
             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584788), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584798), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(584812)}, _
@@ -122,8 +122,8 @@ Partial Public Class DeskASstat
             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585232), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585242), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585256)}, _
             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585266), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585276), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585290)}, _
             {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585300), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585310), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585324)}}
-        enh.spEXTEND = {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585334), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585352)}}
-        enh.fp정의(False, True)
+        fp통계유틸.spEXTEND = {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585334), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585352)}}
+        fp통계유틸.fp정의(False, True)
 
         Dim aa As Farpoint.Win.Spread.SheetView
 
@@ -139,7 +139,7 @@ Partial Public Class DeskASstat
         aa.Columns(1, 4).HorizontalAlignment = Farpoint.Win.Spread.CellHorizontalAlignment.Right
         ' pos turns the two names into column indexes, and the columns from the first to the
         ' second are shaded green.
-        aa.Columns(enh.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585358), True, True), enh.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585370), True, True)).BackColor = System.Drawing.Color.PaleGreen
+        aa.Columns(fp통계유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585358), True, True), fp통계유틸.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(585370), True, True)).BackColor = System.Drawing.Color.PaleGreen
         ' The sheet always has exactly 20 rows.
         aa.RowCount = 20
 
@@ -172,7 +172,7 @@ Partial Public Class DeskASstat
         Call 통계조회(False)
         ' The refresh timer is stopped only after the three calls above have run.
         Me.tm갱신요청.Stop()
-        enf = True
+        is로드완료 = True
     End Sub
 
 
@@ -183,14 +183,14 @@ Partial Public Class DeskASstat
     Private Sub F창설정읽기()
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(2104) Then Exit Sub
         ' A missing setting comes back as elq.
-        els = util.cfgRead(elr, elq, "")
+        창설정기록 = util.cfgRead(elr, elq, "")
         ' A stored record of blanks alone is also replaced by the default.
-        If els.Trim = "" Then els = elq
+        If 창설정기록.Trim = "" Then 창설정기록 = elq
         ' Arguments are taken from fixed positions: top (9, length 5), left (14, length 5), width
         ' (5, length 4) and height (1, length 4).
-        Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(els, 9, 5), True)), CInt(util.drVAL(util.SUBS(els, 14, 5), True)), CInt(util.drVAL(util.SUBS(els, 5, 4), True)), CInt(util.drVAL(util.SUBS(els, 1, 4), True)), False)
+        Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(창설정기록, 9, 5), True)), CInt(util.drVAL(util.SUBS(창설정기록, 14, 5), True)), CInt(util.drVAL(util.SUBS(창설정기록, 5, 4), True)), CInt(util.drVAL(util.SUBS(창설정기록, 1, 4), True)), False)
         ' Everything from position 19 on is the column-width part.
-        elt = util.SUBS(els, 19, 10000000)
+        elt = util.SUBS(창설정기록, 19, 10000000)
         ' Only the width part falls back here, so a record holding size and position without
         ' widths still gets the default widths.
         If elt.Trim.Length = 0 Then elt = util.SUBS(elq, 19, 10000000) '기본값 적용.

@@ -153,7 +153,7 @@ NextRow:
 
         ' nRow is passed by reference, so the caller's counter points at this row after the call.
         nRow = nRow + 1
-        Fp통계S.Cells(nRow, enh.pos("항목", True, True)).Text = c항목
+        Fp통계S.Cells(nRow, fp통계유틸.pos("항목", True, True)).Text = c항목
 
         '당월실적(수량)
         ena = New System.Data.OleDb.OleDbDataAdapter(sqlMON, conn)
@@ -164,52 +164,52 @@ NextRow:
         ' DTOC4 text. When no row matches, the cell keeps its previous text and is not zeroed.
         dt2.DefaultView.RowFilter = "SENDDATE LIKE  '" & SUBS(DTOC4(elw, False), 1, 7) & "%'"
         If dt2.DefaultView.Count > 0 Then
-            Fp통계S.Cells(nRow, enh.pos("당월실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
+            Fp통계S.Cells(nRow, fp통계유틸.pos("당월실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
         End If
 
         '전월실적(수량)
         dt2.DefaultView.RowFilter = "SENDDATE LIKE  '" & SUBS(DTOC4(elx, False), 1, 7) & "%'"
         If dt2.DefaultView.Count > 0 Then
-            Fp통계S.Cells(nRow, enh.pos("전월실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
+            Fp통계S.Cells(nRow, fp통계유틸.pos("전월실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
         End If
 
         '전년도실적(수량)
         dt2.DefaultView.RowFilter = "SENDDATE LIKE  '" & SUBS(DTOC4(ely, False), 1, 7) & "%'"
         If dt2.DefaultView.Count > 0 Then
-            Fp통계S.Cells(nRow, enh.pos("전년도실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
+            Fp통계S.Cells(nRow, fp통계유틸.pos("전년도실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
         End If
 
         '전전년도실적(수량)
         dt2.DefaultView.RowFilter = "SENDDATE LIKE  '" & SUBS(DTOC4(elz, False), 1, 7) & "%'"
         If dt2.DefaultView.Count > 0 Then
-            Fp통계S.Cells(nRow, enh.pos("전전년도실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
+            Fp통계S.Cells(nRow, fp통계유틸.pos("전전년도실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
         End If
 
         '누계실적(수량)
         dt2.DefaultView.RowFilter = "SENDDATE LIKE  '" & SUBS(DTOC4(ema, False), 1, 7) & "%'"
         If dt2.DefaultView.Count > 0 Then
-            Fp통계S.Cells(nRow, enh.pos("누계실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
+            Fp통계S.Cells(nRow, fp통계유틸.pos("누계실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
         End If
         '전년누계실적(수량)
         dt2.DefaultView.RowFilter = "SENDDATE LIKE  '" & SUBS(DTOC4(emb, False), 1, 7) & "%'"
         If dt2.DefaultView.Count > 0 Then
-            Fp통계S.Cells(nRow, enh.pos("전년누계실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
+            Fp통계S.Cells(nRow, fp통계유틸.pos("전년누계실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
         End If
         '전전년누계실적(수량)
         dt2.DefaultView.RowFilter = "SENDDATE LIKE  '" & SUBS(DTOC4(emc, False), 1, 7) & "%'"
         If dt2.DefaultView.Count > 0 Then
-            Fp통계S.Cells(nRow, enh.pos("전전년누계실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
+            Fp통계S.Cells(nRow, fp통계유틸.pos("전전년누계실적(수량)", True, True)).Text = dt2.DefaultView(0).Item(1)
         End If
         '//////////////////////////////////
         ena = New System.Data.OleDb.OleDbDataAdapter(sqlDAY, conn)
         dt2 = New DataTable()
         ena.Fill(dt2)
         ' Eight daily columns, suffixes 00 to 07 from STRZERO, each filled by an exact SENDDATE
-        ' match with the corresponding elu entry.
+        ' match with the corresponding 일별날짜 entry.
         For i = 0 To 7
-            dt2.DefaultView.RowFilter = "SENDDATE = '" & DTOC4(elu(i), False) & "'"
+            dt2.DefaultView.RowFilter = "SENDDATE = '" & DTOC4(일별날짜(i), False) & "'"
             If dt2.DefaultView.Count > 0 Then
-                Fp통계S.Cells(nRow, enh.pos("실적(수량)" & STRZERO(i, 2), True, True)).Text = dt2.DefaultView(0).Item(1)
+                Fp통계S.Cells(nRow, fp통계유틸.pos("실적(수량)" & STRZERO(i, 2), True, True)).Text = dt2.DefaultView(0).Item(1)
             End If
         Next
         ' Lets the grid repaint after each row. Other queued UI events can also run at this point.
@@ -226,7 +226,7 @@ NextRow:
         Dim dt3 As DataTable
         Dim a2 As OleDb.OleDbDataAdapter
         nRow = nRow + 1
-        Fp통계S.Cells(nRow, enh.pos("항목", True, True)).Text = c항목
+        Fp통계S.Cells(nRow, fp통계유틸.pos("항목", True, True)).Text = c항목
         ' Rows labelled 청구분 or 구매분 are shaded pink.
         If c항목 = "청구분" Or c항목 = "구매분" Then
             Fp통계S.Rows(nRow).BackColor = Color.LightPink
@@ -250,42 +250,42 @@ NextRow:
             ' connector (for example "... AND "), or the expression is invalid. The daily columns
             ' compare a five-character slice starting at position 4. The period columns below use
             ' a two-character slice from the same position.
-            dt3.DefaultView.RowFilter = c필터 & "통계번호 " & " = '" & SUBS(DTOC(elu(i), False, 0), 4, 5) & "'"
+            dt3.DefaultView.RowFilter = c필터 & "통계번호 " & " = '" & SUBS(DTOC(일별날짜(i), False, 0), 4, 5) & "'"
             ' With no match, Count is 0, so unlike Fax_Email통계, every cell here is always
             ' overwritten.
-            Fp통계S.Cells(nRow, enh.pos("합계" & STRZERO(i, 2), True, True)).Text = dt3.DefaultView.Count
+            Fp통계S.Cells(nRow, fp통계유틸.pos("합계" & STRZERO(i, 2), True, True)).Text = dt3.DefaultView.Count
         Next
 
         '당월실적!
         '//////////////////////////////////
         dt3.DefaultView.RowFilter = c필터 & "통계번호" & " = '" & SUBS(DTOC(elw, False, 0), 4, 2) & "'"
-        Fp통계S.Cells(nRow, enh.pos("당월실적", True, True)).Text = dt3.DefaultView.Count
+        Fp통계S.Cells(nRow, fp통계유틸.pos("당월실적", True, True)).Text = dt3.DefaultView.Count
         '전월실적!
         '//////////////////////////////////
         dt3.DefaultView.RowFilter = c필터 & "통계번호" & " = '" & SUBS(DTOC(elx, False, 0), 4, 2) & "'"
-        Fp통계S.Cells(nRow, enh.pos("전월실적", True, True)).Text = dt3.DefaultView.Count
+        Fp통계S.Cells(nRow, fp통계유틸.pos("전월실적", True, True)).Text = dt3.DefaultView.Count
 
         '전년도실적
         '//////////////////////////////////
         dt3.DefaultView.RowFilter = c필터 & "통계번호" & " = '" & SUBS(DTOC(ely, False, 0), 4, 2) & "'"
-        Fp통계S.Cells(nRow, enh.pos("전년도실적", True, True)).Text = dt3.DefaultView.Count
+        Fp통계S.Cells(nRow, fp통계유틸.pos("전년도실적", True, True)).Text = dt3.DefaultView.Count
         '전전년도실적
         '//////////////////////////////////
         dt3.DefaultView.RowFilter = c필터 & "통계번호" & " = '" & SUBS(DTOC(elz, False, 0), 4, 2) & "'"
-        Fp통계S.Cells(nRow, enh.pos("전전년도실적", True, True)).Text = dt3.DefaultView.Count
+        Fp통계S.Cells(nRow, fp통계유틸.pos("전전년도실적", True, True)).Text = dt3.DefaultView.Count
 
         '누계실적!
         '//////////////////////////////////
         dt3.DefaultView.RowFilter = c필터 & "통계번호" & " = '" & SUBS(DTOC(ema, False, 0), 4, 2) & "'"
-        Fp통계S.Cells(nRow, enh.pos("누계실적", True, True)).Text = dt3.DefaultView.Count
+        Fp통계S.Cells(nRow, fp통계유틸.pos("누계실적", True, True)).Text = dt3.DefaultView.Count
         '전년누계실적!
         '//////////////////////////////////
         dt3.DefaultView.RowFilter = c필터 & "통계번호" & " = '" & SUBS(DTOC(emb, False, 0), 4, 2) & "'"
-        Fp통계S.Cells(nRow, enh.pos("전년누계실적", True, True)).Text = dt3.DefaultView.Count
+        Fp통계S.Cells(nRow, fp통계유틸.pos("전년누계실적", True, True)).Text = dt3.DefaultView.Count
         '전전년누계실적!
         '//////////////////////////////////
         dt3.DefaultView.RowFilter = c필터 & "통계번호" & " = '" & SUBS(DTOC(emc, False, 0), 4, 2) & "'"
-        Fp통계S.Cells(nRow, enh.pos("전전년누계실적", True, True)).Text = dt3.DefaultView.Count
+        Fp통계S.Cells(nRow, fp통계유틸.pos("전전년누계실적", True, True)).Text = dt3.DefaultView.Count
         System.Windows.Forms.Application.DoEvents()
         Return dt3
     End Function
@@ -297,9 +297,9 @@ NextRow:
         Call F조회()
     End Sub
     Private Sub dt1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dt1.ValueChanged
-        ' Changes are acted on only while enf is True. At those times enq and enr are reset to 0
+        ' Changes are acted on only while is로드완료 is True. At those times enq and enr are reset to 0
         ' and Enable_disable(False) is called.
-        If enf = True Then
+        If is로드완료 = True Then
             enq = 0 : enr = 0
             Enable_disable(False)
         End If

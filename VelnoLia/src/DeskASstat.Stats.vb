@@ -1,17 +1,17 @@
 Partial Public Class DeskASstat
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' elu holds the eight daily dates, index 0 being the server clock's today and index 7 seven
+    ''' 일별날짜 holds the eight daily dates, index 0 being the server clock's today and index 7 seven
     ''' days earlier; it must already have at least eight elements before F통계 runs.
     ''' </summary>
-    Dim elu() As Date
+    Dim 일별날짜() As Date
     ''' <summary>
     ''' Month reference dates: elv, elx, ely, elz, ema, emb and emc label the month columns and
     ''' filter the month queries, and elw's year ends the yearly table loop.
     ''' </summary>
     Dim elv, elw, elx, ely, elz, ema, emb, emc As Date
     ''' <summary>
-    ''' [end] decides whether the past-month SMS totals are queried; enf must be True for either
+    ''' [end] decides whether the past-month SMS totals are queried; is로드완료 must be True for either
     ''' button to run 전송상태체크.
     ''' </summary>
     Dim [end] As Boolean
@@ -36,19 +36,19 @@ Partial Public Class DeskASstat
         ' SMS block advances it by one before writing its own row.
         jj = -1
         For ii = 0 To 7
-            elu(ii) = x서버시계.AddDays(ii * -1)
+            일별날짜(ii) = x서버시계.AddDays(ii * -1)
             ' Header for column D00 to D07 is the SUBS slice of the DTOC text plus util.YOIL for
             ' that date, so the columns run from today back to seven days ago.
-            Fp통계S.ColumnHeader.Cells(0, enh.pos("D" & STRZERO(ii, 2), True, True)).Text = SUBS(DTOC(elu(ii), False, 0), 4, 5) & util.YOIL(elu(ii), False)
+            Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("D" & STRZERO(ii, 2), True, True)).Text = SUBS(DTOC(일별날짜(ii), False, 0), 4, 5) & util.YOIL(일별날짜(ii), False)
         Next
 
-        Fp통계S.ColumnHeader.Cells(0, enh.pos("B00", True, True)).Text = drLEFT(DTOC4(elv, False), 7)    '이달
-        Fp통계S.ColumnHeader.Cells(0, enh.pos("H00", True, True)).Text = drLEFT(DTOC4(elx, False), 7)    '지난달
-        Fp통계S.ColumnHeader.Cells(0, enh.pos("I00", True, True)).Text = drLEFT(DTOC4(ely, False), 7)    '저번달
-        Fp통계S.ColumnHeader.Cells(0, enh.pos("J00", True, True)).Text = drLEFT(DTOC4(elz, False), 7)    '-3달
-        Fp통계S.ColumnHeader.Cells(0, enh.pos("K00", True, True)).Text = drLEFT(DTOC4(ema, False), 7)    '-4달
-        Fp통계S.ColumnHeader.Cells(0, enh.pos("R00", True, True)).Text = drLEFT(DTOC4(emb, False), 7)    '-5달
-        Fp통계S.ColumnHeader.Cells(0, enh.pos("S00", True, True)).Text = drLEFT(DTOC4(emc, False), 7)    '-6달
+        Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("B00", True, True)).Text = drLEFT(DTOC4(elv, False), 7)    '이달
+        Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("H00", True, True)).Text = drLEFT(DTOC4(elx, False), 7)    '지난달
+        Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("I00", True, True)).Text = drLEFT(DTOC4(ely, False), 7)    '저번달
+        Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("J00", True, True)).Text = drLEFT(DTOC4(elz, False), 7)    '-3달
+        Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("K00", True, True)).Text = drLEFT(DTOC4(ema, False), 7)    '-4달
+        Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("R00", True, True)).Text = drLEFT(DTOC4(emb, False), 7)    '-5달
+        Fp통계S.ColumnHeader.Cells(0, fp통계유틸.pos("S00", True, True)).Text = drLEFT(DTOC4(emc, False), 7)    '-6달
 
         Dim ysql, yItem, MonthWD, ysqlDay, ysqlNow As String
         Dim conn, connDB, connTax As OleDb.OleDbConnection
@@ -126,7 +126,7 @@ Partial Public Class DeskASstat
         Try
             jj = jj + 1
             Fp통계S.Rows(jj).ForeColor = Color.Blue
-            Fp통계S.Cells(jj, enh.pos("매출액:", True, True)).Text = "문자발송"
+            Fp통계S.Cells(jj, fp통계유틸.pos("매출액:", True, True)).Text = "문자발송"
 
             Dim connSND1 As New OleDb.OleDbConnection(SMSConnStr)
 
@@ -137,37 +137,37 @@ Partial Public Class DeskASstat
                 da = New OleDb.OleDbDataAdapter(ysql, connSND1)
                 dt = New DataTable
                 da.Fill(dt)
-                Fp통계S.Cells(jj, enh.pos("T00", True, True)).Text = dt.Rows(0)(0)
+                Fp통계S.Cells(jj, fp통계유틸.pos("T00", True, True)).Text = dt.Rows(0)(0)
 
                 ysql = "SELECT ISNULL(Sum(send_cnt),0) FROM rfsms.sc_tran WHERE Convert(char(6), send_date, 112)='" & ely.Year & STRZERO(ely.Month, 2) & "' "
                 da = New OleDb.OleDbDataAdapter(ysql, connSND1)
                 dt = New DataTable
                 da.Fill(dt)
-                Fp통계S.Cells(jj, enh.pos("I00", True, True)).Text = dt.Rows(0)(0)
+                Fp통계S.Cells(jj, fp통계유틸.pos("I00", True, True)).Text = dt.Rows(0)(0)
 
                 ysql = "SELECT ISNULL(Sum(send_cnt),0) FROM rfsms.sc_tran WHERE Convert(char(6), send_date, 112)='" & elz.Year & STRZERO(elz.Month, 2) & "' "
                 da = New OleDb.OleDbDataAdapter(ysql, connSND1)
                 dt = New DataTable
                 da.Fill(dt)
-                Fp통계S.Cells(jj, enh.pos("J00", True, True)).Text = dt.Rows(0)(0)
+                Fp통계S.Cells(jj, fp통계유틸.pos("J00", True, True)).Text = dt.Rows(0)(0)
 
                 ysql = "SELECT ISNULL(Sum(send_cnt),0) FROM rfsms.sc_tran WHERE Convert(char(6), send_date, 112)='" & ema.Year & STRZERO(ema.Month, 2) & "' "
                 da = New OleDb.OleDbDataAdapter(ysql, connSND1)
                 dt = New DataTable
                 da.Fill(dt)
-                Fp통계S.Cells(jj, enh.pos("K00", True, True)).Text = dt.Rows(0)(0)
+                Fp통계S.Cells(jj, fp통계유틸.pos("K00", True, True)).Text = dt.Rows(0)(0)
 
                 ysql = "SELECT ISNULL(Sum(send_cnt),0) FROM rfsms.sc_tran WHERE Convert(char(6), send_date, 112)='" & emb.Year & STRZERO(emb.Month, 2) & "' "
                 da = New OleDb.OleDbDataAdapter(ysql, connSND1)
                 dt = New DataTable
                 da.Fill(dt)
-                Fp통계S.Cells(jj, enh.pos("R00", True, True)).Text = dt.Rows(0)(0)
+                Fp통계S.Cells(jj, fp통계유틸.pos("R00", True, True)).Text = dt.Rows(0)(0)
 
                 ysql = "SELECT ISNULL(Sum(send_cnt),0) FROM rfsms.sc_tran WHERE Convert(char(6), send_date, 112)='" & emc.Year & STRZERO(emc.Month, 2) & "' "
                 da = New OleDb.OleDbDataAdapter(ysql, connSND1)
                 dt = New DataTable
                 da.Fill(dt)
-                Fp통계S.Cells(jj, enh.pos("S00", True, True)).Text = dt.Rows(0)(0)
+                Fp통계S.Cells(jj, fp통계유틸.pos("S00", True, True)).Text = dt.Rows(0)(0)
             End If
 
             ' Fetches the current month's rows once: the row count is the monthly total, and the
@@ -177,13 +177,13 @@ Partial Public Class DeskASstat
             da = New OleDb.OleDbDataAdapter(ysql, connSND1)
             dt = New DataTable
             da.Fill(dt)
-            Fp통계S.Cells(jj, enh.pos("B00", True, True)).Text = dt.Rows.Count
+            Fp통계S.Cells(jj, fp통계유틸.pos("B00", True, True)).Text = dt.Rows.Count
 
             For ii = 0 To 7
                 ' Compares as text: date_client_req is converted to a string and must contain the
                 ' SUBS slice of that day's DTOC text.
-                dt.DefaultView.RowFilter = "Convert(date_client_req,System.String) LIKE '%" & SUBS(DTOC(elu(ii), False, 0), 4, 5) & "%'"
-                Fp통계S.Cells(jj, enh.pos("D" & STRZERO(ii, 2), True, True)).Text = dt.DefaultView.Count
+                dt.DefaultView.RowFilter = "Convert(date_client_req,System.String) LIKE '%" & SUBS(DTOC(일별날짜(ii), False, 0), 4, 5) & "%'"
+                Fp통계S.Cells(jj, fp통계유틸.pos("D" & STRZERO(ii, 2), True, True)).Text = dt.DefaultView.Count
             Next
 
         Catch ex As Exception
@@ -238,27 +238,27 @@ Partial Public Class DeskASstat
         Next
 
         For ii = 0 To Fp통계S.RowCount - 1
-            yTot = CInt(drVAL(Fp통계S.Cells(ii, enh.pos("A00", True, True)).Text, True))
+            yTot = CInt(drVAL(Fp통계S.Cells(ii, fp통계유틸.pos("A00", True, True)).Text, True))
 
             ' Month-end projection from the A00 total: for example, 120 / 12 weekdays so far × 22
             ' weekdays in the month = 220. It replaces whatever B00 held, and is skipped when no
             ' weekday has passed yet.
-            If yDayCnt > 0 Then Fp통계S.Cells(ii, enh.pos("B00", True, True)).Text = CStr(ROUND(CDec(yTot / yDayCnt * yDayJndCnt), 0))
+            If yDayCnt > 0 Then Fp통계S.Cells(ii, fp통계유틸.pos("B00", True, True)).Text = CStr(ROUND(CDec(yTot / yDayCnt * yDayJndCnt), 0))
 
             yCol = 0
             ' Finds the largest daily value among D00 to D07. The strict < keeps the earliest
             ' column on ties, so values 5, 9, 9 mark D01.
             For kk = 1 To 7
-                If drVAL(Fp통계S.Cells(ii, enh.pos("D" & STRZERO(yCol, 2), True, True)).Text, True) < drVAL(Fp통계S.Cells(ii, enh.pos("D" & STRZERO(kk, 2), True, True)).Text, True) Then
+                If drVAL(Fp통계S.Cells(ii, fp통계유틸.pos("D" & STRZERO(yCol, 2), True, True)).Text, True) < drVAL(Fp통계S.Cells(ii, fp통계유틸.pos("D" & STRZERO(kk, 2), True, True)).Text, True) Then
                     yCol = kk
                 End If
             Next
 
-            Fp통계S.Cells(ii, enh.pos("D" & STRZERO(yCol, 2), True, True)).ForeColor = Color.Red
+            Fp통계S.Cells(ii, fp통계유틸.pos("D" & STRZERO(yCol, 2), True, True)).ForeColor = Color.Red
             ' Same peak search over the columns positioned from B01 to B07, again keeping the
             ' first on ties.
-            yDec = enh.pos("B01", True, True)
-            For kk = enh.pos("B02", True, True) To enh.pos("B07", True, True)
+            yDec = fp통계유틸.pos("B01", True, True)
+            For kk = fp통계유틸.pos("B02", True, True) To fp통계유틸.pos("B07", True, True)
                 yDate = CInt(drVAL(Fp통계S.Cells(ii, kk).Text, True))
                 If drVAL(Fp통계S.Cells(ii, yDec).Text, True) < yDate Then
                     yDec = kk
@@ -268,11 +268,11 @@ Partial Public Class DeskASstat
 
             ' Sums every column positioned from T00 to S00 inclusive and divides by 6 no matter
             ' how many columns that span.
-            For kk = enh.pos("T00", True, True) To enh.pos("S00", True, True)
+            For kk = fp통계유틸.pos("T00", True, True) To fp통계유틸.pos("S00", True, True)
                 yDate = CInt(drVAL(Fp통계S.Cells(ii, kk).Text, True))
                 ySum = ySum + yDate
             Next
-            Fp통계S.Cells(ii, enh.pos("U00", True, True)).Text = TRA(CDec(ySum / 6), "'", "", -1, -1)
+            Fp통계S.Cells(ii, fp통계유틸.pos("U00", True, True)).Text = TRA(CDec(ySum / 6), "'", "", -1, -1)
             Fp통계S.Cells(ii, yDec).ForeColor = Color.Red
 
             ' Column 0 is skipped; any other cell showing "#VALUE!" is blanked.
@@ -286,7 +286,7 @@ Partial Public Class DeskASstat
             ' × 100 = 10, appended through TRA with "(" and "%)". Going left to right means each
             ' cell's number is read before its suffix is added. A zero neighbour is skipped so
             ' there is no division by zero.
-            For kk = enh.pos("A01", True, True) To enh.pos("A07", True, True) - 1
+            For kk = fp통계유틸.pos("A01", True, True) To fp통계유틸.pos("A07", True, True) - 1
                 yDate = CInt(drVAL(Fp통계S.Cells(ii, kk).Text, True))
                 yNext = CInt(drVAL(Fp통계S.Cells(ii, kk + 1).Text, True))
                 yDiff = yDate - yNext
@@ -307,14 +307,14 @@ Partial Public Class DeskASstat
 
 
     Private Sub bteTAX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bteTAX상태.Click
-        ' Both buttons do nothing while enf is False; they differ only in the flag passed to
+        ' Both buttons do nothing while is로드완료 is False; they differ only in the flag passed to
         ' 전송상태체크.
-        If enf = False Then Exit Sub
+        If is로드완료 = False Then Exit Sub
         전송상태체크(True)
     End Sub
 
     Private Sub bt새로고침_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt새로고침.Click
-        If enf = False Then Exit Sub
+        If is로드완료 = False Then Exit Sub
         전송상태체크(False)
     End Sub
 
