@@ -23,8 +23,8 @@ Partial Public Class Desk전자충전관리
 
 #Region " 실행 "
     ''' <summary>
-    ''' Saves the answer (ine False) or a new question (ine True), then delivers iox by mail or text
-    ''' according to ioy, reloads the list and re-arms auto refresh. The database write and the
+    ''' Saves the answer (is추가모드 False) or a new question (is추가모드 True), then delivers 답변am by mail or text
+    ''' according to 답변at, reloads the list and re-arms auto refresh. The database write and the
     ''' sending are separate steps, so a send happens after the row is stored.
     ''' </summary>
     Private Sub F답변저장전송()
@@ -53,23 +53,23 @@ Partial Public Class Desk전자충전관리
             .Parameters.Add("@memberNum", OleDbType.VarChar, 50)
             .Parameters.Add("@portal", OleDbType.Integer, 50)
             .Parameters.Add("@eMethod", OleDbType.Integer, 50)
-            .Parameters("@id").Value = iop
-            .Parameters("@writer").Value = ioz
-            .Parameters("@emailAddr").Value = ipa
+            .Parameters("@id").Value = 질문입력시간
+            .Parameters("@writer").Value = 답변자
+            .Parameters("@emailAddr").Value = 답변업체
             .Parameters("@subj").Value = iow
-            .Parameters("@content").Value = iox.Trim
-            .Parameters("@stCode1").Value = ior
-            .Parameters("@stCode2").Value = iou
-            .Parameters("@stCode3").Value = iov
-            .Parameters("@stCode4").Value = ioy
+            .Parameters("@content").Value = 답변am.Trim
+            .Parameters("@stCode1").Value = 질문qid
+            .Parameters("@stCode2").Value = 질문업체
+            .Parameters("@stCode3").Value = 질문자
+            .Parameters("@stCode4").Value = 답변at
             .Parameters("@mainNo").Value = ipb
-            .Parameters("@subNo").Value = ipc
-            .Parameters("@memberNum").Value = ipe
+            .Parameters("@subNo").Value = 답변업체정보
+            .Parameters("@memberNum").Value = 요청정보
             .Parameters("@portal").Value = 0 '0 = 질문답변 포털사이트
             .Parameters("@eMethod").Value = 0 '0 = 메일, 1 = 문자발송
         End With
         Try
-            If (ine = False) Then '답변 저장
+            If (is추가모드 = False) Then '답변 저장
                 ' ansDay is stamped from the server-side date expression StrGetDate, not from the
                 ' client clock.
                 com.CommandText = "update EMailQuestion set ansDay=(" & StrGetDate & "),id=@id,writer=@writer,emailAddr=@emailAddr,subj=@subj,content=@content,stCode1=@stCode1,stCode2=@stCode2,stCode3=@stCode3,stCode4=@stCode4,mainNo=@mainNo,subNo=@subNo," & _
@@ -89,33 +89,33 @@ Partial Public Class Desk전자충전관리
             conn.Close() : Return
         End Try
         conn.Close()
-        ion = 0
-        ioo = 0
-        ' Mail goes out only for ioy "1", an address longer than 3 characters, and a positive drAT
-        ' result for "@". Line breaks in iox become <br> in the HTML body.
-        If ioy = "1" And ipi.Length > 3 And drAT("@", ipi, False) > 0 Then
+        시리얼번호 = 0
+        태그값 = 0
+        ' Mail goes out only for 답변at "1", an address longer than 3 characters, and a positive drAT
+        ' result for "@". Line breaks in 답변am become <br> in the HTML body.
+        If 답변at = "1" And 고객이메일정보.Length > 3 And drAT("@", 고객이메일정보, False) > 0 Then
             Dim xcc As String = ""
-            If ion > 0 Then
-                xcc = xcc & "<div><div><b>" & url_Help(ion) & "</b></div><div><img src=" & Chr(34) & url_Help_images() & "logo.gif" & Chr(34) & "></div></div>"
+            If 시리얼번호 > 0 Then
+                xcc = xcc & "<div><div><b>" & url_Help(시리얼번호) & "</b></div><div><img src=" & Chr(34) & url_Help_images() & "logo.gif" & Chr(34) & "></div></div>"
             End If
-            If ioo > 0 Then
-                xcc = xcc & "<div><div><b>" & url_Help(ioo) & "</b></div><div><img src=" & Chr(34) & url_Help_images() & "logo.gif" & Chr(34) & "></div></div>"
+            If 태그값 > 0 Then
+                xcc = xcc & "<div><div><b>" & url_Help(태그값) & "</b></div><div><img src=" & Chr(34) & url_Help_images() & "logo.gif" & Chr(34) & "></div></div>"
             End If
-            F메일송신("Dr.Net답변", ipi, "답변 이메일입니다.", "<div style='font-size:9pt;'>" & STRT(iox, vbCrLf, "<br>") & xcc, "", False) '유틸파일 안에 존재
+            F메일송신("Dr.Net답변", 고객이메일정보, "답변 이메일입니다.", "<div style='font-size:9pt;'>" & STRT(답변am, vbCrLf, "<br>") & xcc, "", False) '유틸파일 안에 존재
         End If
-        ' Text goes out only for ioy "2" with a number of at least 10 characters. Subjects
+        ' Text goes out only for 답변at "2" with a number of at least 10 characters. Subjects
         ' starting with "SMS: " get the raw answer; other subjects are passed through prtASPACE
         ' with 80 and " ▶ ".
-        If ioy = "2" And iph.Length >= 10 Then
+        If 답변at = "2" And 고객휴대전화.Length >= 10 Then
             If drLEFT(iow, 5) = "SMS: " Then
-                F공지문자발송({iph}, "답변 문자입니다." & vbLf & iox, "", "", "답변문자발송", False)
+                F공지문자발송({고객휴대전화}, "답변 문자입니다." & vbLf & 답변am, "", "", "답변문자발송", False)
             Else
                 ' A red answer box sends only the heading, without the answer text; colors are
                 ' compared through their ToString forms.
                 If tb답변.ForeColor.ToString = Color.Red.ToString Then
-                    F공지문자발송({iph}, prtASPACE("답변 문자입니다.", 80, " ▶ "), "", "", "답변문자발송", False)
+                    F공지문자발송({고객휴대전화}, prtASPACE("답변 문자입니다.", 80, " ▶ "), "", "", "답변문자발송", False)
                 Else
-                    F공지문자발송({iph}, prtASPACE("답변 문자입니다." & vbLf & iox, 80, " ▶ "), "", "", "답변문자발송", False)
+                    F공지문자발송({고객휴대전화}, prtASPACE("답변 문자입니다." & vbLf & 답변am, 80, " ▶ "), "", "", "답변문자발송", False)
                 End If
             End If
         End If
@@ -283,14 +283,14 @@ Partial Public Class Desk전자충전관리
         Me.Cursor = Cursors.WaitCursor
         Dim xrw As Integer = fpS.ActiveRowIndex
         If fpS.RowCount = 0 Then Me.Cursor = Cursors.Arrow : Return
-        Dim x상호 As String = fpS.Cells(xrw, ipz.pos("업체", True, True)).Text
+        Dim x상호 As String = fpS.Cells(xrw, fpS유틸.pos("업체", True, True)).Text
         x상호 = STRT(x상호, "㈜", "")
         x상호 = STRT(x상호, "(농)", Chr(34))
-        현재주문순번 = CInt(fpS.Cells(xrw, ipz.pos("고유번호", True, True)).Value)
-        config.xMAC복사(0) = fpS.Cells(xrw, ipz.pos("사번", True, True)).Text
+        현재주문순번 = CInt(fpS.Cells(xrw, fpS유틸.pos("고유번호", True, True)).Value)
+        config.xMAC복사(0) = fpS.Cells(xrw, fpS유틸.pos("사번", True, True)).Text
         config.xMAC복사(1) = x상호 '업체,가맹점명
-        config.xMAC복사(2) = fpS.Cells(xrw, ipz.pos("상호", True, True)).Text
-        config.xMAC복사(3) = fpS.Cells(xrw, ipz.pos("현대번호", True, True)).Text
+        config.xMAC복사(2) = fpS.Cells(xrw, fpS유틸.pos("상호", True, True)).Text
+        config.xMAC복사(3) = fpS.Cells(xrw, fpS유틸.pos("현대번호", True, True)).Text
         SIGN(config.xMAC복사(0), 1, "상호 복사", False, False, True)
         config.x상담창_상호검색 = F순상호(config.xMAC복사(0))
         Me.Cursor = Cursors.Arrow
@@ -338,23 +338,23 @@ Partial Public Class Desk전자충전관리
         If fpS.IsSelected(xrw, 0) = False Then SIGN("문자답변을 블럭 선택 후 실행해주세요.", 2, "문자답변 자료 삭제", True, False, True) : Return
         F선택행읽기()
         ' Users other than "a" face limits unless the subject starts with one of the listed
-        ' prefixes; iop is overwritten here with the row's 작성일 text.
+        ' prefixes; 질문입력시간 is overwritten here with the row's 작성일 text.
         If config.xJIGWON <> "a" And drLEFT(iow, 7) <> "goodbye" And drLEFT(iow, 6) <> "se_out" And drLEFT(iow, 6) <> "re_out" And drLEFT(iow, 6) <> "re_ins" Then
-            iop = fpS.Cells(xrw, ipz.pos("작성일", True, True)).Text
-            ' Passes for text entries (ioy "2") or rows written more than 30 days before the
+            질문입력시간 = fpS.Cells(xrw, fpS유틸.pos("작성일", True, True)).Text
+            ' Passes for text entries (답변at "2") or rows written more than 30 days before the
             ' server clock; a non-text row written 29 days earlier is refused.
-            If ioy = "2" Or CTOD(drLEFT(iop, 10)) < config.x서버시계.AddDays(-30) Then '2 = SMS
+            If 답변at = "2" Or CTOD(drLEFT(질문입력시간, 10)) < config.x서버시계.AddDays(-30) Then '2 = SMS
             Else
                 MsgBox("한달 경과 하지않는 문자입력자료는 삭제하실 수 없습니다.") : Return
             End If
-            If fpS.Cells(xrw, ipz.pos("자료", True, True)).Text <> inc Then
+            If fpS.Cells(xrw, fpS유틸.pos("자료", True, True)).Text <> inc Then
                 MsgBox("질문,답변 자료는 삭제하실 수 없습니다." & vbLf & "해당 자료를 확인해주세요.") : Return
             End If
         End If
         ' The prompt shows the first 20 characters of the subject, the one-based row number and
         ' the recipient.
-        If MsgBox("해당자료가 삭제 됩니다." & vbLf & vbLf & drLEFT(iow, 20), MsgBoxStyle.YesNo, "선택 " & CStr(xrw + 1) & "번째 행" & vbLf & fpS.Cells(xrw, ipz.pos("받는사람", True, True)).Text) = MsgBoxResult.No Then Return
-        Dim xidx As Integer = CInt(fpS.Cells(xrw, ipz.pos("고유번호", True, True)).Value)
+        If MsgBox("해당자료가 삭제 됩니다." & vbLf & vbLf & drLEFT(iow, 20), MsgBoxStyle.YesNo, "선택 " & CStr(xrw + 1) & "번째 행" & vbLf & fpS.Cells(xrw, fpS유틸.pos("받는사람", True, True)).Text) = MsgBoxResult.No Then Return
+        Dim xidx As Integer = CInt(fpS.Cells(xrw, fpS유틸.pos("고유번호", True, True)).Value)
         Dim xcc As String = "delete from EMailQuestion where idx=" & CStr(xidx)
         Dim xreturn As Boolean = NoneQryHome(xcc, "")
         F목록새로고침(-1)

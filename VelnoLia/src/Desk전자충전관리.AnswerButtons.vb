@@ -10,32 +10,32 @@ Partial Public Class Desk전자충전관리
     Inherits System.Windows.Forms.Form
 
 #Region  "편집관련"
-    Private ine As Boolean  '추가모드중
-    Private ing As Boolean  '수정모드중
+    Private is추가모드 As Boolean  '추가모드중
+    Private is수정모드 As Boolean  '수정모드중
     Private inv As Boolean  'vip 체크
 
-    Private ion As Integer    '시리얼
-    Private ioo As Integer    'tag
-    Private iop As String    '질문입력시간
-    Private ioq As String    '답변입력시간
-    Private ior As String    '질문 qid
-    Private ios As String    '질문 jid
-    Private iou As String    '질문업체
-    Private iov As String    '질문자
-    Private iox As String    '답변 am
-    Private ioy As String    '답변 at
-    Private ioz As String    '답변자
-    Private ipa As String    '답변업체
-    Private ipc As String    '답변업체정보
-    Private ipe As String    '요청정보
-    Private ipf As String    '결과정보
-    Private ipg As String    '납품일시
-    Private iph As String    '고객휴대전화
-    Private ipi As String    '고객이메일정보
+    Private 시리얼번호 As Integer    '시리얼
+    Private 태그값 As Integer    'tag
+    Private 질문입력시간 As String    '질문입력시간
+    Private 답변입력시간 As String    '답변입력시간
+    Private 질문qid As String    '질문 qid
+    Private 질문jid As String    '질문 jid
+    Private 질문업체 As String    '질문업체
+    Private 질문자 As String    '질문자
+    Private 답변am As String    '답변 am
+    Private 답변at As String    '답변 at
+    Private 답변자 As String    '답변자
+    Private 답변업체 As String    '답변업체
+    Private 답변업체정보 As String    '답변업체정보
+    Private 요청정보 As String    '요청정보
+    Private 결과정보 As String    '결과정보
+    Private 납품일시 As String    '납품일시
+    Private 고객휴대전화 As String    '고객휴대전화
+    Private 고객이메일정보 As String    '고객이메일정보
 
-    Private ipl As String    '답변처리DB
+    Private 답변처리DB As String    '답변처리DB
 
-    Private ipz As fp유틸
+    Private fpS유틸 As fp유틸
 #End Region
 #Region  "메일관련"
 #End Region
@@ -62,8 +62,8 @@ Partial Public Class Desk전자충전관리
         Cursor = Cursors.WaitCursor
 
         '답변DB에 저장할 값
-        현재주문순번 = CInt(fpS.Cells(IntSelection, ipz.pos("qidx", True, True)).Value)
-        iov = fpS.Cells(IntSelection, ipz.pos("qm", True, True)).Text
+        현재주문순번 = CInt(fpS.Cells(IntSelection, fpS유틸.pos("qidx", True, True)).Value)
+        질문자 = fpS.Cells(IntSelection, fpS유틸.pos("qm", True, True)).Text
 
 
         '답변DB에서 읽기
@@ -71,9 +71,9 @@ Partial Public Class Desk전자충전관리
         conn.Open()
 
         Dim comm As System.Data.OleDb.OleDbCommand = conn.CreateCommand()
-        ' ipl supplies the table name for every query on this screen, and 현재주문순번 is joined into the
+        ' 답변처리DB supplies the table name for every query on this screen, and 현재주문순번 is joined into the
         ' text as the key.
-        Dim iCmd As String = "select * from " + ipl + " where qidx=" + CStr(현재주문순번)
+        Dim iCmd As String = "select * from " + 답변처리DB + " where qidx=" + CStr(현재주문순번)
         Dim dAdapter As New System.Data.OleDb.OleDbDataAdapter(iCmd, conn)
         Dim dTable As New System.Data.DataTable
         Try
@@ -96,14 +96,14 @@ Partial Public Class Desk전자충전관리
         If dTable.Rows.Count > 0 Then
             ' Only the first returned row is used, since qidx selects a single record.
             With dTable.Rows(0)
-                ior = .Item("qid")
+                질문qid = .Item("qid")
                 ' Nullable columns go through util.NullToStr or util.NullToNum. Columns read
                 ' directly here assume a non-null value.
-                ios = util.NullToStr(.Item("jid"))
-                iou = .Item("qm")
-                ioy = .Item("at")
-                iov = .Item("qm")
-                ipc = util.NullToStr(.Item("ai"))  '답변업체정보
+                질문jid = util.NullToStr(.Item("jid"))
+                질문업체 = .Item("qm")
+                답변at = .Item("at")
+                질문자 = .Item("qm")
+                답변업체정보 = util.NullToStr(.Item("ai"))  '답변업체정보
 
                 'To,From,횟수,고객이메일들(엮어서)
                 수신문자원문 = util.NullToStr(.Item("ms"))
@@ -111,41 +111,41 @@ Partial Public Class Desk전자충전관리
                 ' this decoded state, so the reply template depends on this call running first.
                 현재주문.Decoding(수신문자원문)
 
-                ipe = util.NullToStr(.Item("mq"))
+                요청정보 = util.NullToStr(.Item("mq"))
                 ' A null cflw2 or cflw3 becomes a number through util.NullToNum before
                 ' Convert.ToInt32 turns it into an Integer.
-                ion = Convert.ToInt32(util.NullToNum(.Item("cflw2")))
-                ioo = Convert.ToInt32(util.NullToNum(.Item("cflw3")))
+                시리얼번호 = Convert.ToInt32(util.NullToNum(.Item("cflw2")))
+                태그값 = Convert.ToInt32(util.NullToNum(.Item("cflw3")))
 
-                ipg = util.NullToStr(.Item("as"))
+                납품일시 = util.NullToStr(.Item("as"))
 
                 ' The phone number is passed through util.F전화번호체크 before it is shown and stored in
-                ' iph.
-                iph = util.F전화번호체크(util.NullToStr(.Item("cfll")))
-                tb휴대폰.Text = iph
-                ipi = util.NullToStr(.Item("pm"))
-                tb메일.Text = ipi
+                ' 고객휴대전화.
+                고객휴대전화 = util.F전화번호체크(util.NullToStr(.Item("cfll")))
+                tb휴대폰.Text = 고객휴대전화
+                고객이메일정보 = util.NullToStr(.Item("pm"))
+                tb메일.Text = 고객이메일정보
                 ' All three buttons are reset to the default colour before the checks below.
                 ' Without this, red highlighting from a previously selected row would carry over.
                 bt휴대폰.ForeColor = SystemColors.ControlText
                 bt메일.ForeColor = SystemColors.ControlText
                 imgDN.ForeColor = SystemColors.ControlText
 
-                iop = .Item("qt")
-                ioq = .Item("at")
-                ioz = .Item("qm")
+                질문입력시간 = .Item("qt")
+                답변입력시간 = .Item("at")
+                답변자 = .Item("qm")
                 iow = .Item("am")
-                ipa = util.NullToStr(.Item("ai"))
-                iox = .Item("at")
-                ipf = util.NullToStr(.Item("cflw4"))
+                답변업체 = util.NullToStr(.Item("ai"))
+                답변am = .Item("at")
+                결과정보 = util.NullToStr(.Item("cflw4"))
 
                 ' The button turns red only when the record has a non-empty phone number. The mail
                 ' check below follows the same rule.
-                If iph.Length > 0 Then
+                If 고객휴대전화.Length > 0 Then
                     bt휴대폰.ForeColor = Color.Red
                 End If
 
-                If ipi.Length > 0 Then
+                If 고객이메일정보.Length > 0 Then
                     bt메일.ForeColor = Color.Red
                 End If
 
@@ -175,14 +175,14 @@ Partial Public Class Desk전자충전관리
 
         '-----------------------------------------
 
-        If ios.Trim.Length = 12 Then
+        If 질문jid.Trim.Length = 12 Then
             ' The free-line lookup uses config.ConnStr, not the host connection, and binds jid as
             ' a parameter. It runs only when the trimmed jid is exactly 12 characters long.
             ' Otherwise the jid cell keeps its current colours.
             Dim conn800 As New System.Data.OleDb.OleDbConnection(config.ConnStr)
             Dim iCmd800 As String = "select TFT_LINETYPE from T_KTIS_TB_FREE_TEL where TFT_TEL=?"
             Dim dAdapter800 As New System.Data.OleDb.OleDbDataAdapter(iCmd800, conn800)
-            dAdapter800.SelectCommand.Parameters.AddWithValue("?", ios)
+            dAdapter800.SelectCommand.Parameters.AddWithValue("?", 질문jid)
             Dim dTable800 As New System.Data.DataTable
             dAdapter800.Fill(dTable800)
 
@@ -191,14 +191,14 @@ Partial Public Class Desk전자충전관리
                 ' line type found turns it red. When no row matches, the cell goes back to white
                 ' on black.
                 If util.drLEFT(dTable800.Rows(0).Item("TFT_LINETYPE"), 1) = "2" Then  '800형광
-                    fpS.Cells(IntSelection, ipz.pos("jid", True, True)).BackColor = Color.Orange
+                    fpS.Cells(IntSelection, fpS유틸.pos("jid", True, True)).BackColor = Color.Orange
                 Else
-                    fpS.Cells(IntSelection, ipz.pos("jid", True, True)).BackColor = Color.Red
+                    fpS.Cells(IntSelection, fpS유틸.pos("jid", True, True)).BackColor = Color.Red
                 End If
-                fpS.Cells(IntSelection, ipz.pos("jid", True, True)).ForeColor = Color.White
+                fpS.Cells(IntSelection, fpS유틸.pos("jid", True, True)).ForeColor = Color.White
             Else
-                fpS.Cells(IntSelection, ipz.pos("jid", True, True)).BackColor = Color.White
-                fpS.Cells(IntSelection, ipz.pos("jid", True, True)).ForeColor = Color.Black
+                fpS.Cells(IntSelection, fpS유틸.pos("jid", True, True)).BackColor = Color.White
+                fpS.Cells(IntSelection, fpS유틸.pos("jid", True, True)).ForeColor = Color.Black
             End If
 
         End If
@@ -220,9 +220,9 @@ Partial Public Class Desk전자충전관리
 #Region " 실 행 "
         tb질문.Text = ""
 
-        ' ipe is set to a fixed marker instead of request data, so a new answer has no request
+        ' 요청정보 is set to a fixed marker instead of request data, so a new answer has no request
         ' information loaded from the database.
-        ipe = "신규답변"
+        요청정보 = "신규답변"
         Dim IntSelection As Integer = fpS.ActiveRowIndex
         ' Column 0 of the active row must be selected. Otherwise the user is warned and nothing
         ' changes.
@@ -234,20 +234,20 @@ Partial Public Class Desk전자충전관리
         ' The date comes from util.DTOC4 and the time from the first five characters of the
         ' "HH:mm:ss" format. "HH" is the 24-hour clock, so a server time of 14:05:33 gives
         ' "14:05".
-        iop = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
-        ioq = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
-        ior = fpS.Cells(IntSelection, ipz.pos("qid", True, True)).Text
-        iov = fpS.Cells(IntSelection, ipz.pos("qm", True, True)).Text
+        질문입력시간 = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
+        답변입력시간 = util.DTOC4(config.x서버시계, False) + " " + util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5)
+        질문qid = fpS.Cells(IntSelection, fpS유틸.pos("qid", True, True)).Text
+        질문자 = fpS.Cells(IntSelection, fpS유틸.pos("qm", True, True)).Text
 
         ' A new answer starts with both counters at zero instead of the cflw2 and cflw3 values.
-        ion = 0
-        ioo = 0
+        시리얼번호 = 0
+        태그값 = 0
 
         tb질문.Text = "Virtual Input"
-        ioz = "Virtual"
+        답변자 = "Virtual"
         iow = "VirualAM"
-        ipa = config.xJIGWON명
-        tb답변자.Text = ipa
+        답변업체 = config.xJIGWON명
+        tb답변자.Text = 답변업체
 
 
         tb질문.ReadOnly = True
@@ -259,8 +259,8 @@ Partial Public Class Desk전자충전관리
 
         ' bt추가답하기_Click enables add mode and disables edit mode before calling F답변버튼표시(False). bt수정답하기_Click clears both
         ' flags instead.
-        ine = True
-        ing = False
+        is추가모드 = True
+        is수정모드 = False
 
         Call F답변버튼표시(False)
 #End Region
@@ -282,11 +282,11 @@ Partial Public Class Desk전자충전관리
         '-------------------------------------------
 
         '답변DB에 저장할 값
-        현재주문순번 = CInt(fpS.Cells(IntSelection, ipz.pos("qidx", True, True)).Value)
+        현재주문순번 = CInt(fpS.Cells(IntSelection, fpS유틸.pos("qidx", True, True)).Value)
 
 
         '답변DB에서 읽기
-        Dim iCmd As String = "select * from " + ipl + " where qidx=" + CStr(현재주문순번)
+        Dim iCmd As String = "select * from " + 답변처리DB + " where qidx=" + CStr(현재주문순번)
 
         Dim conn As New System.Data.OleDb.OleDbConnection(config.HostConnStr)
         conn.Open()
@@ -308,7 +308,7 @@ Partial Public Class Desk전자충전관리
 
         If dTable.Rows.Count > 0 Then
 
-            ipa = config.xJIGWON명
+            답변업체 = config.xJIGWON명
 
             With dTable.Rows(0)
 
@@ -319,7 +319,7 @@ Partial Public Class Desk전자충전관리
                     If MsgBox("답변을 수정하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then conn.Close() : Exit Sub
 
                 ElseIf .Item("at") = "답변자" Then
-                    If ipa <> .Item("am") Then
+                    If 답변업체 <> .Item("am") Then
                         If MsgBox(.Item("qm") + "씨에서 진행 중입니다. 수정하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                             conn.Close()
                             Exit Sub
@@ -333,19 +333,19 @@ Partial Public Class Desk전자충전관리
                     End If
 
                 End If
-                tb답변자.Text = ipa
+                tb답변자.Text = 답변업체
 
                 Dim eComm As System.Data.OleDb.OleDbCommand = conn.CreateCommand()
                 ' The claim writes the in-progress marker into at. The grid row is then marked
                 ' "답변자" in blue, so others see the request is being handled.
-                eComm.CommandText = "update " + ipl + " set at=? where qidx=" + CStr(현재주문순번)
+                eComm.CommandText = "update " + 답변처리DB + " set at=? where qidx=" + CStr(현재주문순번)
                 eComm.Parameters.AddWithValue("?", "답변자")
                 eComm.ExecuteNonQuery()
 
-                fpS.Cells(IntSelection, ipz.pos("condition", True, True)).Text = "답변자"
-                fpS.Cells(IntSelection, ipz.pos("condition", True, True)).BackColor = Color.Blue
-                fpS.Cells(IntSelection, ipz.pos("condition", True, True)).ForeColor = Color.White
-                fpS.Cells(IntSelection, ipz.pos("at", True, True)).Text = ipa
+                fpS.Cells(IntSelection, fpS유틸.pos("condition", True, True)).Text = "답변자"
+                fpS.Cells(IntSelection, fpS유틸.pos("condition", True, True)).BackColor = Color.Blue
+                fpS.Cells(IntSelection, fpS유틸.pos("condition", True, True)).ForeColor = Color.White
+                fpS.Cells(IntSelection, fpS유틸.pos("at", True, True)).Text = 답변업체
 
             End With
 
@@ -359,8 +359,8 @@ Partial Public Class Desk전자충전관리
         ' The question stays read-only while the answerer and answer fields become editable.
         tb답변자.ReadOnly = False
         tb답변.ReadOnly = False
-        ine = False
-        ing = False
+        is추가모드 = False
+        is수정모드 = False
 
         Call F답변버튼표시(False)
 
@@ -410,19 +410,19 @@ Partial Public Class Desk전자충전관리
             Exit Sub
         End If
 
-        ipa = tb답변자.Text
-        iox = tb답변.Text
+        답변업체 = tb답변자.Text
+        답변am = tb답변.Text
 
         ' inv affects only one send. It is cleared as soon as "vip긴급" is chosen, so the next send
         ' is "일반답변" unless inv is set again.
         If inv Then
-            ioy = "vip긴급"
+            답변at = "vip긴급"
             inv = False
         Else
-            ioy = "일반답변"
+            답변at = "일반답변"
         End If
 
-        ' F답변저장전송 runs only after both fields are validated and ipa, iox and ioy have been updated
+        ' F답변저장전송 runs only after both fields are validated and 답변업체, 답변am and 답변at have been updated
         ' from the form.
         Call F답변저장전송()
 #End Region

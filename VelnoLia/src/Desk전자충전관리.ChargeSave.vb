@@ -219,7 +219,7 @@ Partial Public Class Desk전자충전관리
         Dim custcode As String
         ifp = fpS.ActiveRowIndex
         ' The handler acts only on a selected active row whose 시간표시 text starts with "배달약속".
-        If Not fpS.IsSelected(ifp, 0) Or drLEFT(fpS.Cells(ifp, ipz.pos("시간표시", True, True)).Text, 4) <> "배달약속" Then
+        If Not fpS.IsSelected(ifp, 0) Or drLEFT(fpS.Cells(ifp, fpS유틸.pos("시간표시", True, True)).Text, 4) <> "배달약속" Then
             SIGN("거래처 지정을 할 수 없습니다.", 2, "취소", True, False, True)
             Exit Sub
         End If
@@ -240,7 +240,7 @@ Partial Public Class Desk전자충전관리
 
             Dim ibu As Integer
             ' The hidden smsState cell supplies the 번호 key of the iMSN row to update.
-            ibu = fpS.Cells(ifp, ipz.pos("smsState", True, True)).Value
+            ibu = fpS.Cells(ifp, fpS유틸.pos("smsState", True, True)).Value
             '마지막 칸에 직접 hiden change
             F선택행읽기()
             현재주문.고객코드 = drVAL(arg(0), True)
@@ -270,10 +270,10 @@ Partial Public Class Desk전자충전관리
         Dim ifp As Integer
         Dim retbox, vcode, tcode As String
         ifp = fpS.ActiveRowIndex
-        tcode = fpS.Cells(ifp, ipz.pos("구분", True, True)).Text
-        vcode = fpS.Cells(ifp, ipz.pos("배달약속", True, True)).Text
+        tcode = fpS.Cells(ifp, fpS유틸.pos("구분", True, True)).Text
+        vcode = fpS.Cells(ifp, fpS유틸.pos("배달약속", True, True)).Text
         Dim ibu As Integer
-        ibu = fpS.Cells(ifp, ipz.pos("smsState", True, True)).Value
+        ibu = fpS.Cells(ifp, fpS유틸.pos("smsState", True, True)).Value
         If tcode = "" Then
             MsgBox("배달/팩스 가 아닙니다.")
             Exit Sub

@@ -10,7 +10,7 @@ Partial Public Class Desk전자충전관리
     Dim fpAI진입열 As Integer
 
     ''' <summary>
-    ''' Takes the row's pfCHARTID and pfPaCID cells (columns found by name through ipz.pos), loads
+    ''' Takes the row's pfCHARTID and pfPaCID cells (columns found by name through fpS유틸.pos), loads
     ''' every AAS message for that id newest first and uses only the first one. It then builds a
     ''' one-line summary and writes it to AP.LASTSSAA for the pfPaCID record. If no message exists,
     ''' nothing is written; the Finally block closes the connection whether or not a step throws.
@@ -19,8 +19,8 @@ Partial Public Class Desk전자충전관리
         If 1 = 1 Then
 
 
-            iov = fpS.Cells(row, ipz.pos("pfCHARTID", True, True)).Text
-            현재주문순번 = fpS.Cells(row, ipz.pos("pfPaCID", True, True)).Text
+            질문자 = fpS.Cells(row, fpS유틸.pos("pfCHARTID", True, True)).Text
+            현재주문순번 = fpS.Cells(row, fpS유틸.pos("pfPaCID", True, True)).Text
 
             Dim cn As New OleDbConnection(config.HostShopConnStr)
             Dim da As OleDbDataAdapter
@@ -30,7 +30,7 @@ Partial Public Class Desk전자충전관리
                 cn.Open()
 
                 da = New OleDbDataAdapter(sql, cn)
-                da.SelectCommand.Parameters.Add("?", OleDbType.Integer).Value = iov
+                da.SelectCommand.Parameters.Add("?", OleDbType.Integer).Value = 질문자
                 Dim dt As New DataTable
                 da.Fill(dt)
                 If dt.Rows.Count > 0 Then
@@ -129,7 +129,7 @@ Partial Public Class Desk전자충전관리
 
 
             If bt종료.Text = "전송" Then
-                If ing Then
+                If is수정모드 Then
                     Dim xx As DialogResult = MsgBox("답 저장 후 문의 확인 수정을 하여야 합니다.진행하시겠습니까?", MsgBoxStyle.YesNo, "진행확인")
                     If xx <> DialogResult.Yes Then Exit Sub
 

@@ -27,18 +27,18 @@ Partial Class Desk전자충전관리
         Dim 쿼리 As String
         Dim 업체명 As String
         Select Case 필드
-            ' Column indexes are looked up by header name through ipz.pos. Clicks in any other
+            ' Column indexes are looked up by header name through fpS유틸.pos. Clicks in any other
             ' column fall through and do nothing.
-            Case ipz.pos("처리제외여부", True, True), _
-                ipz.pos("입금여부", True, True), _
-                ipz.pos("계산서발행여부", True, True), _
-                ipz.pos("용지승인여부", True, True), _
-                ipz.pos("영남지사처리여부", True, True)
+            Case fpS유틸.pos("처리제외여부", True, True), _
+                fpS유틸.pos("입금여부", True, True), _
+                fpS유틸.pos("계산서발행여부", True, True), _
+                fpS유틸.pos("용지승인여부", True, True), _
+                fpS유틸.pos("영남지사처리여부", True, True)
                 ' Auto refresh is switched off before the save starts.
                 ck자동갱신.Checked = False
                 체크값 = CBool(fpS.Cells(행, 필드).Value)
                 Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-                현재주문순번 = CInt(fpS.Cells(행, ipz.pos("주문번호", True, True)).Value)
+                현재주문순번 = CInt(fpS.Cells(행, fpS유틸.pos("주문번호", True, True)).Value)
                 연결 = New OleDbConnection(config.HostConnStr)
                 쿼리 = "SELECT * FROM [주문구비요청목록] WHERE [주문번호] = " & 현재주문순번
                 어댑터 = New OleDbDataAdapter(쿼리, 연결)
@@ -54,20 +54,20 @@ Partial Class Desk전자충전관리
                     ' re-encoded, so only the clicked column's flag is set below.
                     현재주문.Decoding(수신문자원문)
                     Select Case 필드
-                        Case ipz.pos("처리제외여부", True, True)
+                        Case fpS유틸.pos("처리제외여부", True, True)
                             ' A tick stores 제외 and records the current user as 제외자. Clearing the
                             ' tick stores 정상 and still overwrites 제외자.
                             현재주문.처리제외여부 = util.StrIF(체크값, "제외", "정상")
                             현재주문.제외자 = config.xID
-                        Case ipz.pos("입금여부", True, True)
+                        Case fpS유틸.pos("입금여부", True, True)
                             ' The other four flags store 완료 when ticked and an empty string when
                             ' cleared.
                             현재주문.입금여부 = util.StrIF(체크값, "완료", "")
-                        Case ipz.pos("계산서발행여부", True, True)
+                        Case fpS유틸.pos("계산서발행여부", True, True)
                             현재주문.계산서발행여부 = util.StrIF(체크값, "완료", "")
-                        Case ipz.pos("용지승인여부", True, True)
+                        Case fpS유틸.pos("용지승인여부", True, True)
                             현재주문.용지승인여부 = util.StrIF(체크값, "완료", "")
-                        Case ipz.pos("영남지사처리여부", True, True)
+                        Case fpS유틸.pos("영남지사처리여부", True, True)
                             현재주문.영남지사처리여부 = util.StrIF(체크값, "완료", "")
                     End Select
                     ' The re-encoded text replaces the 구비사항 column, and the adapter's
@@ -83,8 +83,8 @@ Partial Class Desk전자충전관리
                     Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 End Try
                 '체크리포트
-                If 필드 = ipz.pos("입금<1>", True, True) And 체크값 And fpS.Cells(행, ipz.pos("업체명", True, True)).BackColor.ToString = Drawing.Color.Red.ToString Then
-                    업체명 = fpS.Cells(행, ipz.pos("업체명", True, True)).Text
+                If 필드 = fpS유틸.pos("입금<1>", True, True) And 체크값 And fpS.Cells(행, fpS유틸.pos("업체명", True, True)).BackColor.ToString = Drawing.Color.Red.ToString Then
+                    업체명 = fpS.Cells(행, fpS유틸.pos("업체명", True, True)).Text
                     ' Only a Yes answer records the charge sale and sends the shortage mail.
                     If MsgBox(" 충전금액", MsgBoxStyle.YesNo, 업체명) = MsgBoxResult.Yes Then
                         '메일보내기
@@ -243,8 +243,8 @@ Partial Class Desk전자충전관리
     Private Sub F화면초기화()
         config.OCommMsgBank.set초기화("")
         현재주문 = New COrderMsn
-        ipe = "`"
-        ios = """"
+        요청정보 = "`"
+        질문jid = """"
         bt휴대폰.ForeColor = SystemColors.ControlText
         bt메일.ForeColor = SystemColors.ControlText
         imgDN.ForeColor = SystemColors.ControlText

@@ -37,13 +37,13 @@ Partial Public Class Desk전자충전관리
         fpS.AddSelection(rowPOS, 0, 1, 1)
         System.Windows.Forms.Application.DoEvents()
 
-        retStr조회후 = fpS.Cells(rowPOS, ipz.pos("조회후", True, True)).Text
-        retStr전화번호 = fpS.Cells(rowPOS, ipz.pos("전화번호", True, True)).Text
+        retStr조회후 = fpS.Cells(rowPOS, fpS유틸.pos("조회후", True, True)).Text
+        retStr전화번호 = fpS.Cells(rowPOS, fpS유틸.pos("전화번호", True, True)).Text
 
         Select Case colPOS
             ' Edit and reset columns turn auto-refresh off and call F선택행읽기. F업체정보복사 is called only when
             ' the row's 조회후 cell has non-blank text.
-            Case ipz.pos("내용수정", True, True), ipz.pos("초기화", True, True)
+            Case fpS유틸.pos("내용수정", True, True), fpS유틸.pos("초기화", True, True)
                 ck자동갱신.Checked = False
                 Call F선택행읽기()
                 If retStr조회후.Trim.Length > 0 Then
@@ -51,8 +51,8 @@ Partial Public Class Desk전자충전관리
                 End If
             ' Clicks on the balance, phone, voicemail and schedule columns take no action here and
             ' leave auto-refresh as it was.
-            Case ipz.pos("잔액조회", True, True), ipz.pos("잔액확인", True, True), ipz.pos("전화", True, True), _
-            ipz.pos("음성사서함", True, True), ipz.pos("일정과거리", True, True)
+            Case fpS유틸.pos("잔액조회", True, True), fpS유틸.pos("잔액확인", True, True), fpS유틸.pos("전화", True, True), _
+            fpS유틸.pos("음성사서함", True, True), fpS유틸.pos("일정과거리", True, True)
             Case Else
                 ck자동갱신.Checked = False
                 Call F선택행읽기()
@@ -60,7 +60,7 @@ Partial Public Class Desk전자충전관리
 
         ' This check runs after the column branch whatever column was clicked: a row whose 문자 cell
         ' is marked 전화번호없음 gets F최근메시지요약 for that row, followed by another F선택행읽기.
-        If util.drLEFT(fpS.Cells(rowPOS, ipz.pos("문자", True, True)).Text, 6) = "전화번호없음" Then
+        If util.drLEFT(fpS.Cells(rowPOS, fpS유틸.pos("문자", True, True)).Text, 6) = "전화번호없음" Then
             Call F최근메시지요약(rowPOS)
             Call F선택행읽기()
         End If
@@ -204,7 +204,7 @@ Partial Public Class Desk전자충전관리
         Dim rowpos As Integer
 
         rowpos = Me.fpS.ActiveRowIndex
-        If Me.fpS.IsSelected(rowpos, 0) = False Or util.drLEFT(fpS.Cells(rowpos, ipz.pos("수신처", True, True)).Text, 4) <> "전화번호" Then
+        If Me.fpS.IsSelected(rowpos, 0) = False Or util.drLEFT(fpS.Cells(rowpos, fpS유틸.pos("수신처", True, True)).Text, 4) <> "전화번호" Then
             util.SIGN("먼저, 수신처를 선택해주세요", 2, "", True, False, True)
             Exit Sub
         End If
@@ -221,7 +221,7 @@ Partial Public Class Desk전자충전관리
             If CDbl(arrRetD(0)) <= 0 Then Exit Sub
             Dim strShipTo As String = arrRetD(1)
             Dim strShipAddr As String = CStr(DBUtil.GuraeRead("Gurae지역", CInt(arrRetD(0)), True, False))
-            in가족번호 = CInt(Me.fpS.Cells(rowpos, ipz.pos("KEY", True, True)).Value)
+            in가족번호 = CInt(Me.fpS.Cells(rowpos, fpS유틸.pos("KEY", True, True)).Value)
             Dim boo As Boolean
 
             ' Single quotes are doubled so names containing apostrophes stay inside the SQL string
@@ -392,8 +392,8 @@ Partial Public Class Desk전자충전관리
         Dim ssql As String = ""
         Dim i As Integer
         For i = 0 To fpS.RowCount - 1
-            If Me.fpS.Cells(i, ipz.pos("입금명", True, True)).Text = "입금명" Then
-                int입금번호 = CInt(Me.fpS.Cells(i, ipz.pos("KEY", True, True)).Text)
+            If Me.fpS.Cells(i, fpS유틸.pos("입금명", True, True)).Text = "입금명" Then
+                int입금번호 = CInt(Me.fpS.Cells(i, fpS유틸.pos("KEY", True, True)).Text)
 
                 ssql = "SELECT * FROM tblExCharge WHERE SID=" & CStr(int입금번호)
                 oda = New OleDb.OleDbDataAdapter(ssql, hostConn)
@@ -410,9 +410,9 @@ Partial Public Class Desk전자충전관리
                     수신문자원문 = util.NullToStr(dr.Item("SMS"))
 
                     현재주문.Decoding(수신문자원문)
-                    현재주문.예금주 = Me.fpS.Cells(i, ipz.pos("실명", True, True)).Text
-                    현재주문.입금일자4자리DOT = Me.fpS.Cells(i, ipz.pos("입금일", True, True)).Text
-                    현재주문.입금액 = CInt(util.drVAL(Me.fpS.Cells(i, ipz.pos("입금액", True, True)).Text, True))
+                    현재주문.예금주 = Me.fpS.Cells(i, fpS유틸.pos("실명", True, True)).Text
+                    현재주문.입금일자4자리DOT = Me.fpS.Cells(i, fpS유틸.pos("입금일", True, True)).Text
+                    현재주문.입금액 = CInt(util.drVAL(Me.fpS.Cells(i, fpS유틸.pos("입금액", True, True)).Text, True))
                     dr.Item("SMS") = 현재주문.Encoding
 
                     oda.Update(dt)
@@ -430,10 +430,10 @@ Partial Public Class Desk전자충전관리
         Dim rowpos As Integer = Me.fpS.ActiveRowIndex
         Dim colPOS As Integer = Me.fpS.ActiveColumnIndex
         Select Case colPOS
-            Case ipz.pos("입금명", True, True), ipz.pos("실명", True, True), ipz.pos("입금가능액", True, True)
+            Case fpS유틸.pos("입금명", True, True), fpS유틸.pos("실명", True, True), fpS유틸.pos("입금가능액", True, True)
                 ' Editing 입금명, 실명 or 입금가능액 blanks the row's 감싸주기 cell and marks a pending save,
                 ' which the next LeaveCell or Leave performs.
-                Me.fpS.Cells(rowpos, ipz.pos("감싸주기", True, True)).Text = ""
+                Me.fpS.Cells(rowpos, fpS유틸.pos("감싸주기", True, True)).Text = ""
                 is입금셀수정 = True
         End Select
     End Sub
@@ -457,7 +457,7 @@ Partial Public Class Desk전자충전관리
         Select Case Me.fp진입열
             ' The editing control is cast to GeneralEditor, turned GreenYellow, and the cursor
             ' placed at the start of the text.
-            Case ipz.pos("입금명", True, True), ipz.pos("입금가능액", True, True), ipz.pos("실명", True, True)
+            Case fpS유틸.pos("입금명", True, True), fpS유틸.pos("입금가능액", True, True), fpS유틸.pos("실명", True, True)
                 Dim cell As FarPoint.Win.Spread.CellType.GeneralEditor
                 cell = CType(fp.EditingControl, FarPoint.Win.Spread.CellType.GeneralEditor)
                 cell.BackColor = Color.GreenYellow

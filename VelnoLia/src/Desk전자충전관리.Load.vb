@@ -8,7 +8,7 @@ Partial Public Class Desk전자충전관리
 
     ''' <summary>
     ''' Set in F기본정보설정 from the demo-room name and phone, each falling back to the service name or
-    ''' phone, and then copied into ior and iou.
+    ''' phone, and then copied into 질문qid and 질문업체.
     ''' </summary>
     Dim inc, ind As String
 
@@ -102,10 +102,10 @@ Partial Public Class Desk전자충전관리
             .fp정의(False, True)
         End With
         '-------------------------------------------------------------------
-        ipz = New fp유틸(fp)
-        ' The main grid's columns are defined through ipz; the pos calls later in Load and in
+        fpS유틸 = New fp유틸(fp)
+        ' The main grid's columns are defined through fpS유틸; the pos calls later in Load and in
         ' F기본정보설정 look columns up by these names.
-        With ipz
+        With fpS유틸
             .spFIELD = New String(,) { _
                                 {"서비스전화00", "", ""}, _
                                 {"서비스전화01", "", ""}, _
@@ -216,7 +216,7 @@ Partial Public Class Desk전자충전관리
         '--------------------------------------------------------------------------
         For ii = 0 To fpS.ColumnCount - 1
             Select Case ii
-                Case ipz.pos("상담내용", True, True), ipz.pos("에이전트", True, True), ipz.pos("A설치일", True, True)
+                Case fpS유틸.pos("상담내용", True, True), fpS유틸.pos("에이전트", True, True), fpS유틸.pos("A설치일", True, True)
                 Case Else
                     fpS.Columns(ii).AllowAutoSort = True
             End Select
@@ -226,47 +226,47 @@ Partial Public Class Desk전자충전관리
         CType(콤보박스체크, CellType.CheckBoxCellType).ThreeState = False
         CType(콤보박스체크, CellType.CheckBoxCellType).TextTrue = "완료" & Chr(13) & "제외"
         CType(콤보박스체크, CellType.CheckBoxCellType).TextFalse = ""
-        fpS.Columns(ipz.pos("서비스전화02", True, True)).ForeColor = System.Drawing.Color.Red
-        fpS.Columns(ipz.pos("서비스전화02", True, True)).CellType = 콤보박스체크
+        fpS.Columns(fpS유틸.pos("서비스전화02", True, True)).ForeColor = System.Drawing.Color.Red
+        fpS.Columns(fpS유틸.pos("서비스전화02", True, True)).CellType = 콤보박스체크
         ' Unlocked so this check column can be toggled even though the sheet is protected.
-        fpS.Columns(ipz.pos("서비스전화02", True, True)).Locked = False
+        fpS.Columns(fpS유틸.pos("서비스전화02", True, True)).Locked = False
         '--------------------------------------------------------------------------
         화살표체크 = New CellType.CheckBoxCellType
         CType(화살표체크, CellType.CheckBoxCellType).ThreeState = False
         CType(화살표체크, CellType.CheckBoxCellType).TextTrue = "상향"
         CType(화살표체크, CellType.CheckBoxCellType).TextFalse = ""
-        fpS.Columns(ipz.pos("서비스전화01", True, True)).ForeColor = System.Drawing.Color.Red
-        fpS.Columns(ipz.pos("서비스전화01", True, True)).CellType = 화살표체크
+        fpS.Columns(fpS유틸.pos("서비스전화01", True, True)).ForeColor = System.Drawing.Color.Red
+        fpS.Columns(fpS유틸.pos("서비스전화01", True, True)).CellType = 화살표체크
         ' Also unlocked and editable; 서비스전화00 below gets the same kind of cell but stays locked,
         ' so it only shows its value.
-        fpS.Columns(ipz.pos("서비스전화01", True, True)).Locked = False
+        fpS.Columns(fpS유틸.pos("서비스전화01", True, True)).Locked = False
 
         '--------------------------------------------------------------------------
         버튼체크 = New CellType.CheckBoxCellType
         CType(버튼체크, CellType.CheckBoxCellType).ThreeState = False
         CType(버튼체크, CellType.CheckBoxCellType).TextTrue = "상향"
         CType(버튼체크, CellType.CheckBoxCellType).TextFalse = ""
-        fpS.Columns(ipz.pos("서비스전화00", True, True)).ForeColor = System.Drawing.Color.Red
-        fpS.Columns(ipz.pos("서비스전화00", True, True)).CellType = 버튼체크
+        fpS.Columns(fpS유틸.pos("서비스전화00", True, True)).ForeColor = System.Drawing.Color.Red
+        fpS.Columns(fpS유틸.pos("서비스전화00", True, True)).CellType = 버튼체크
 
         '--------------------------------------------------------------------------
         추가체크1 = New CellType.CheckBoxCellType
         CType(추가체크1, CellType.CheckBoxCellType).ThreeState = False
         CType(추가체크1, CellType.CheckBoxCellType).TextTrue = "확인4"
         CType(추가체크1, CellType.CheckBoxCellType).TextFalse = ""
-        fpS.Columns(ipz.pos("체크열4", True, True)).ForeColor = System.Drawing.Color.Red
-        fpS.Columns(ipz.pos("체크열4", True, True)).CellType = 추가체크1
+        fpS.Columns(fpS유틸.pos("체크열4", True, True)).ForeColor = System.Drawing.Color.Red
+        fpS.Columns(fpS유틸.pos("체크열4", True, True)).CellType = 추가체크1
 
         '--------------------------------------------------------------------------
         추가체크2 = New CellType.CheckBoxCellType
         CType(추가체크2, CellType.CheckBoxCellType).ThreeState = False
         CType(추가체크2, CellType.CheckBoxCellType).TextTrue = "확인5"
         CType(추가체크2, CellType.CheckBoxCellType).TextFalse = ""
-        fpS.Columns(ipz.pos("체크열5", True, True)).ForeColor = System.Drawing.Color.Red
-        fpS.Columns(ipz.pos("체크열5", True, True)).CellType = 추가체크2
+        fpS.Columns(fpS유틸.pos("체크열5", True, True)).ForeColor = System.Drawing.Color.Red
+        fpS.Columns(fpS유틸.pos("체크열5", True, True)).CellType = 추가체크2
 
         이미지체크 = New CellType.ImageCellType
-        fpS.Columns(ipz.pos("입력자", True, True)).CellType = 이미지체크
+        fpS.Columns(fpS유틸.pos("입력자", True, True)).CellType = 이미지체크
         '--------------------------------------------------------------------------
 
         dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) & "-1-1")
@@ -333,22 +333,22 @@ Partial Public Class Desk전자충전관리
         If ind.Length <= 7 Then
             ind = sv서비스전화
         End If
-        ior = inc : iou = ind
-        iov = xCPU
-        iop = "0.0.9005" '-버젼
-        ioq = "상담담당자"
-        ioy = "예시 연구소"
+        질문qid = inc : 질문업체 = ind
+        질문자 = xCPU
+        질문입력시간 = "0.0.9005" '-버젼
+        답변입력시간 = "상담담당자"
+        답변at = "예시 연구소"
         ipb = "000-00-00000"
-        ipc = "홍길동"
+        답변업체정보 = "홍길동"
         수신문자원문 = "예시시 예시구 예시로 1"
-        ipe = "서비스"
-        ioz = "소프트웨어"
-        ipa = "http://www.sample.example"
+        요청정보 = "서비스"
+        답변자 = "소프트웨어"
+        답변업체 = "http://www.sample.example"
         iow = "000-000-0000"
-        iox = "http://web.sample.example"
-        ipf = "예시 전산"
-        iph = "예시 홈페이지"
-        ipi = "예시 슬로건"
+        답변am = "http://web.sample.example"
+        결과정보 = "예시 전산"
+        고객휴대전화 = "예시 홈페이지"
+        고객이메일정보 = "예시 슬로건"
 
         bt추가답하기.ForeColor = Color.Black
         ' All columns are made visible first, so that the role check below starts from a full grid
@@ -356,7 +356,7 @@ Partial Public Class Desk전자충전관리
         fpS.Columns(0, fpS.ColumnCount - 1).Visible = True
         If config.xJIGWON = "자원" Then
             ' For this role, every column from A설치일 through the last one is hidden.
-            fpS.Columns(ipz.pos("A설치일", True, True), fpS.ColumnCount - 1).Visible = False
+            fpS.Columns(fpS유틸.pos("A설치일", True, True), fpS.ColumnCount - 1).Visible = False
         End If
         F조회하기_준비(-1)
 

@@ -30,8 +30,8 @@ Partial Public Class Desk전자충전관리
 
         Dim i As Integer = fpS.ActiveRowIndex
 
-        Dim 카드번호 As String = fpS.Cells(i, ipz.pos("카드번호", True, True)).Text
-        Dim 사용금액 As String = fpS.Cells(i, ipz.pos("사용금액", True, True)).Text
+        Dim 카드번호 As String = fpS.Cells(i, fpS유틸.pos("카드번호", True, True)).Text
+        Dim 사용금액 As String = fpS.Cells(i, fpS유틸.pos("사용금액", True, True)).Text
 
         Dim frmBrow As XBROW
         Dim retAr As String()
@@ -108,10 +108,10 @@ Partial Public Class Desk전자충전관리
         End If
 
         Dim i As Integer = fpS.ActiveRowIndex
-        Dim 주문번호 As Integer = CInt(fpS.Cells(i, ipz.pos("주문번호", True, True)).Text)
-        Dim 주문내역 As String = fpS.Cells(i, ipz.pos("주문내역", True, True)).Text
-        Dim 카드번호 As String = fpS.Cells(i, ipz.pos("카드번호", True, True)).Text
-        Dim 처리상태 As String = fpS.Cells(i, ipz.pos("처리상태", True, True)).Text
+        Dim 주문번호 As Integer = CInt(fpS.Cells(i, fpS유틸.pos("주문번호", True, True)).Text)
+        Dim 주문내역 As String = fpS.Cells(i, fpS유틸.pos("주문내역", True, True)).Text
+        Dim 카드번호 As String = fpS.Cells(i, fpS유틸.pos("카드번호", True, True)).Text
+        Dim 처리상태 As String = fpS.Cells(i, fpS유틸.pos("처리상태", True, True)).Text
 
         Dim msn As COrderMsn = New COrderMsn
         msn.Decoding(주문내역)

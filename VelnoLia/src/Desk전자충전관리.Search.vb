@@ -69,7 +69,7 @@ Partial Public Class Desk전자충전관리
         End If
 
         Dim sql_top_Tag As Integer = 200
-        sSql = "" & sql_top_Tag & "" & ipl & _
+        sSql = "" & sql_top_Tag & "" & 답변처리DB & _
                " SELECT N.*,B.CUSTNAME,D.Outdate,D.XrayDate,D.InOut FROM TS_CALL_CENTER N,Customer B,DailyOut D" & _
                " WHERE N.C_IPADDR<>'050-' AND N.CUSTNO=B.CUSTNO AND N.PCHARTNO = D.PCHARTNO(+)" & _
                sSql & "" & sSql_제외 & ""
@@ -178,45 +178,45 @@ Partial Public Class Desk전자충전관리
             Dim row As DataRowView = 조회표.DefaultView(k)
 
             현재주문순번 = row("XX22") 'C_No 시퀀스키
-            ior = util.NullToStr(row("XX02")) 'Pchartno
-            ios = util.NullToStr(row("AA03")) 'callno
-            ioy = util.NullToStr(row("AA05")) 'call_in_yn
-            iov = util.NullToStr(row("AA07")) '메모 Dr_memo 진료실 메모
-            iop = util.NullToStr(row("AA09")) '응답 Receive_yn
-            ioq = util.NullToStr(row("AA14")) '전화오는시간 c_datetime
-            iou = util.NullToStr(row("AA17")) '상태 acording
-            ipf = util.NullToStr(row("CUSTNAME"))
-            ipc = util.NullToStr(row("OutDate"))
+            질문qid = util.NullToStr(row("XX02")) 'Pchartno
+            질문jid = util.NullToStr(row("AA03")) 'callno
+            답변at = util.NullToStr(row("AA05")) 'call_in_yn
+            질문자 = util.NullToStr(row("AA07")) '메모 Dr_memo 진료실 메모
+            질문입력시간 = util.NullToStr(row("AA09")) '응답 Receive_yn
+            답변입력시간 = util.NullToStr(row("AA14")) '전화오는시간 c_datetime
+            질문업체 = util.NullToStr(row("AA17")) '상태 acording
+            결과정보 = util.NullToStr(row("CUSTNAME"))
+            답변업체정보 = util.NullToStr(row("OutDate"))
             수신문자원문 = util.NullToStr(row("XrayDate"))
-            ioz = util.NullToStr(row("CUSTNO"))
+            답변자 = util.NullToStr(row("CUSTNO"))
             iow = util.NullToStr(row("AA03"))
-            ipa = util.NullToStr(row("BK31"))
-            iox = util.NullToStr(row("XX02"))
-            ipg = util.NullToStr(row("적요1"))
+            답변업체 = util.NullToStr(row("BK31"))
+            답변am = util.NullToStr(row("XX02"))
+            납품일시 = util.NullToStr(row("적요1"))
 
-            ion = Convert.ToInt32(util.NullToNum(row("XX08")))
+            시리얼번호 = Convert.ToInt32(util.NullToNum(row("XX08")))
 
 
             If util.drLEFT(row("Call_time"), 10) = util.DTOC4(config.x서버시계) Then
                 td_count = td_count + 1
             End If
 
-            If ioy = "N" Or ioy = "D" Then
+            If 답변at = "N" Or 답변at = "D" Then
 
                 inCount = inCount + 1
                 ' For rows with this particular Acording value, z1 is incremented. The loop then
                 ' looks for another row whose Pm_Empid equals this row's XX02 and whose Acording
-                ' is different and not blank. With Acording "Kim", ipa becomes "[Kim]님이 담당".
+                ' is different and not blank. With Acording "Kim", 답변업체 becomes "[Kim]님이 담당".
                 If row("Acording") = "홍길동" Then
                     z1 = z1 + 1
                     chk = True
                     For kk As Integer = 0 To 조회표.DefaultView.Count - 1
                         Dim row2 As DataRowView = 조회표.DefaultView(kk)
 
-                        If ior = util.NullToStr(row2("Pm_Empid")) AndAlso _
+                        If 질문qid = util.NullToStr(row2("Pm_Empid")) AndAlso _
                             util.NullToStr(row2("Acording")) <> "홍길동" AndAlso util.NullToStr(row2("Acording")) <> "" Then
 
-                            ipa = "[" & util.NullToStr(row2("Acording")) & "]님이 담당"
+                            답변업체 = "[" & util.NullToStr(row2("Acording")) & "]님이 담당"
 
                             Exit For
                         End If
@@ -224,7 +224,7 @@ Partial Public Class Desk전자충전관리
                         row2 = Nothing
                     Next kk
 
-                ElseIf ioy = "D" Then
+                ElseIf 답변at = "D" Then
                     jaChangeDataFlag = True
                 End If
                 ' In mode -1 the slice Util.SUBS(iow, 8, 10) of each call number is collected. The
@@ -236,7 +236,7 @@ Partial Public Class Desk전자충전관리
                     If paChangeRow = -1 Then
                         j_listBookChangeNo.Add(Util.SUBS(iow, 8, 10))
                     Else
-                        Util.SIGN("수신NO=" & j_listBookChangeNo(paChangeRow) & vbCrLf & "전화번호=" & ior & vbCrLf & "환자명=" & vbCrLf & "콜누적=" & inCount + 1 & "", 5, "", False, False, True)
+                        Util.SIGN("수신NO=" & j_listBookChangeNo(paChangeRow) & vbCrLf & "전화번호=" & 질문qid & vbCrLf & "환자명=" & vbCrLf & "콜누적=" & inCount + 1 & "", 5, "", False, False, True)
                         jaPrintButton3 = True
                     End If
 
@@ -254,35 +254,35 @@ Partial Public Class Desk전자충전관리
 
             Dim row As DataRowView = 조회표.DefaultView(kk)
             현재주문순번 = row("XX22") 'C_No 시퀀스키
-            ior = util.NullToStr(row("XX02")) 'Pchartno
-            ios = util.NullToStr(row("AA03")) 'callno
-            ioy = util.NullToStr(row("AA05")) 'call_in_yn
-            iov = util.NullToStr(row("AA07")) '메모 Dr_memo 진료실 메모
+            질문qid = util.NullToStr(row("XX02")) 'Pchartno
+            질문jid = util.NullToStr(row("AA03")) 'callno
+            답변at = util.NullToStr(row("AA05")) 'call_in_yn
+            질문자 = util.NullToStr(row("AA07")) '메모 Dr_memo 진료실 메모
 
-            iop = util.NullToStr(row("AA09")) '응답 Receive_yn
+            질문입력시간 = util.NullToStr(row("AA09")) '응답 Receive_yn
 
-            ioq = util.NullToStr(row("AA14")) '전화오는시간 c_datetime
-            iou = util.NullToStr(row("AA17")) '상태 acording
+            답변입력시간 = util.NullToStr(row("AA14")) '전화오는시간 c_datetime
+            질문업체 = util.NullToStr(row("AA17")) '상태 acording
 
-            ipf = util.NullToStr(row("CUSTNAME"))
-            ipc = util.NullToStr(row("OutDate"))
+            결과정보 = util.NullToStr(row("CUSTNAME"))
+            답변업체정보 = util.NullToStr(row("OutDate"))
             수신문자원문 = util.NullToStr(row("XrayDate"))
-            ioz = util.NullToStr(row("CUSTNO"))
+            답변자 = util.NullToStr(row("CUSTNO"))
             iow = util.NullToStr(row("AA03"))
-            ipa = util.NullToStr(row("BK31"))
-            iox = util.NullToStr(row("XX02"))
-            ipg = util.NullToStr(row("적요1"))
+            답변업체 = util.NullToStr(row("BK31"))
+            답변am = util.NullToStr(row("XX02"))
+            납품일시 = util.NullToStr(row("적요1"))
 
-            ion = Convert.ToInt32(util.NullToNum(row("XX08")))
+            시리얼번호 = Convert.ToInt32(util.NullToNum(row("XX08")))
 
-            If ioy <> "Y" And ioy <> "D" Then
+            If 답변at <> "Y" And 답변at <> "D" Then
                 inCount = inCount + 1
                 F행채우기(inCount, True)
 
                 ' The first row in this pass whose c_datetime date is not today gets a thick black
                 ' top border across all columns. This marks where older calls begin, and
                 ' paDateBorder keeps it to a single row.
-                If paDateBorder = False And util.drLEFT(ioq, 10) <> util.DTOC4(Today) Then
+                If paDateBorder = False And util.drLEFT(답변입력시간, 10) <> util.DTOC4(Today) Then
                     fpS.Cells(inCount, 0, inCount, fpS.ColumnCount - 1).Border = _
                            New FarPoint.Win.LineBorder(System.Drawing.Color.Black, 2, False, True, False, False)
 

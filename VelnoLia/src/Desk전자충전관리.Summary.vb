@@ -52,8 +52,8 @@ Partial Public Class Desk전자충전관리
         bt매출전표.Enabled = False
 
         Dim ikf As Boolean = True
-        Dim be As String = fpS.Cells(a, ipz.pos(eb(863086), True, True)).Text  '입금요약
-        Dim i As String = fpS.Cells(a, ipz.pos(eb(863094), True, True)).Text   '충전요약
+        Dim be As String = fpS.Cells(a, fpS유틸.pos(eb(863086), True, True)).Text  '입금요약
+        Dim i As String = fpS.Cells(a, fpS유틸.pos(eb(863094), True, True)).Text   '충전요약
         iok = eb(863106)   '선택됨
 
         '-------------------------------------------------
