@@ -5,7 +5,7 @@ Partial Public Class CHOGE
     ''' Builds the ledger for the account picked in ListView1 in two passes over one in-memory list
     ''' of entries. The first pass folds every entry dated before MDAY1 into the opening balance
     ''' r재고자산 without printing it. The second pass prints each remaining entry into prt.fpS and
-    ''' keeps a running balance in bve. Both passes use the same rules for how each kind of entry
+    ''' keeps a running balance in 계정원장잔액. Both passes use the same rules for how each kind of entry
     ''' moves the balance, so a change to one kind has to be made in both Select Case blocks.
     ''' </summary>
     Private Sub F계정원장(ByVal prt As frmPRINT)
@@ -109,18 +109,18 @@ Partial Public Class CHOGE
                 Exit Sub
             End If
             r재고자산 += bal
-            ' bvh holds one Object array per entry, in the order rows are read across all years.
+            ' 읽은전표 holds one Object array per entry, in the order rows are read across all years.
             ' Positions are fixed: 0 date, 1 kind, 2 the bvk value, 3 buseo, 4 jangbu, 5 bvo, 6
             ' bvp, 7 amt, 8 dcamt, 9 sdamt, 10 iamt, 11 docnum, 12 code. Both passes below read
             ' the entries back by these indexes.
-            bvh = New System.Collections.ArrayList
+            읽은전표 = New System.Collections.ArrayList
             ' Each year in the range has its own voucher table, chosen through cYY(yy). The tables
             ' are read one after another with the same command object.
             For yy = MYEAR1 To MYEAR2
 
-                bvf = "Select * From GUR" & cYY(yy) & " Where "
+                계정원장쿼리 = "Select * From GUR" & cYY(yy) & " Where "
                 cmd.CommandText = "Select A.CODE,A.GUBN,B.BUSEO,B.JANGBU,B.DOCNUM,B.BDATE,B.JEDATE,B.MISUGUBN,B.AMT,B.DCAMT,B.SDAMT,B.IAMT,B.DCJIYK,B.MGYEJCODE,B.IMSIGUM From GURNUM" & _
-                            bvf & " B Where " & drLEFT(MDAY1, 5) & " Between '01" & "' and '" & MDAY2 & "'"
+                            계정원장쿼리 & " B Where " & drLEFT(MDAY1, 5) & " Between '01" & "' and '" & MDAY2 & "'"
                 Try
                     rd = cmd.ExecuteReader
                 Catch ex As System.Exception
@@ -150,37 +150,37 @@ Partial Public Class CHOGE
                     code = Convert.ToInt32(NullToNum(rd!CODE))
                     ' Every row gives one entry whose kind is F옛날계정(gubn) rather than the raw
                     ' gubn. Rows with gubn 11 or 12 add more entries below.
-                    bvh.Add(New Object() {bdate, F옛날계정(gubn), bvk, buseo, jangbu, bvo, bvp, amt, dcamt, sdamt, iamt, docnum, code})
+                    읽은전표.Add(New Object() {bdate, F옛날계정(gubn), bvk, buseo, jangbu, bvo, bvp, amt, dcamt, sdamt, iamt, docnum, code})
                     Select Case gubn
                         Case 11
                             ' A gubn 11 row also gets a mirrored kind 20 entry. In it, bvl fills
                             ' the bvk slot, and buseo and jangbu, bvo and bvp, and amt and dcamt
                             ' trade places.
-                            bvh.Add(New Object() {bdate, 20, bvl, jangbu, buseo, bvp, bvo, dcamt, amt, sdamt, iamt, docnum, code})
+                            읽은전표.Add(New Object() {bdate, 20, bvl, jangbu, buseo, bvp, bvo, dcamt, amt, sdamt, iamt, docnum, code})
                             ' A nonzero iamt adds a third, kind 8 entry with amt 23, sdamt equal
                             ' to iamt and iamt 0. Its two account slots take dcamt, or 16 when
                             ' dcamt is below 10. Example: dcamt 5 and iamt 300 give bvk 16, amt
                             ' 23, dcamt 16, sdamt 300.
                             If iamt <> 0 Then
                                 If dcamt < 10 Then
-                                    bvh.Add(New Object() {bdate, 8, 16, buseo, jangbu, bvo, bvp, 23, 16, iamt, 0, docnum, code})
+                                    읽은전표.Add(New Object() {bdate, 8, 16, buseo, jangbu, bvo, bvp, 23, 16, iamt, 0, docnum, code})
                                 Else
-                                    bvh.Add(New Object() {bdate, 8, dcamt, buseo, jangbu, bvo, bvp, 23, dcamt, iamt, 0, docnum, code})
+                                    읽은전표.Add(New Object() {bdate, 8, dcamt, buseo, jangbu, bvo, bvp, 23, dcamt, iamt, 0, docnum, code})
                                 End If
                             End If
 
                         Case 12
                             ' A gubn 12 row mirrors into a kind 21 entry, built the same way as
                             ' the kind 20 mirror above.
-                            bvh.Add(New Object() {bdate, 21, bvl, jangbu, buseo, bvp, bvo, dcamt, amt, sdamt, iamt, docnum, code})
+                            읽은전표.Add(New Object() {bdate, 21, bvl, jangbu, buseo, bvp, bvo, dcamt, amt, sdamt, iamt, docnum, code})
                             If iamt <> 0 Then
                                 ' The third entry follows the gubn 11 rule but falls back to 126.
                                 ' Here buseo and jangbu, and bvo and bvp, are stored in swapped
                                 ' order.
                                 If dcamt < 10 Then
-                                    bvh.Add(New Object() {bdate, 8, 126, jangbu, buseo, bvp, bvo, 23, 126, iamt, 0, docnum, code})
+                                    읽은전표.Add(New Object() {bdate, 8, 126, jangbu, buseo, bvp, bvo, 23, 126, iamt, 0, docnum, code})
                                 Else
-                                    bvh.Add(New Object() {bdate, 8, dcamt, jangbu, buseo, bvp, bvo, 23, dcamt, iamt, 0, docnum, code})
+                                    읽은전표.Add(New Object() {bdate, 8, dcamt, jangbu, buseo, bvp, bvo, 23, dcamt, iamt, 0, docnum, code})
                                 End If
                             End If
                     End Select
@@ -189,7 +189,7 @@ Partial Public Class CHOGE
                 rd.Close()
             Next
 
-            ' From here on all data comes from bvh, so the connection is released.
+            ' From here on all data comes from 읽은전표, so the connection is released.
             mgr30.Close()
 
             ' Stays -1 when no entry is dated on or after MDAY1. In that case only the
@@ -197,20 +197,20 @@ Partial Public Class CHOGE
             Dim fposition As Integer = -1
             ' Opening-balance pass: entries are taken in list order, and each one dated before
             ' MDAY1 changes r재고자산 by the printing pass's rules without printing anything.
-            For i = 0 To bvh.Count - 1
-                bdate = bvh(i)(0)
-                gubn = bvh(i)(1)
-                bvk = bvh(i)(2)
-                buseo = bvh(i)(3)
-                jangbu = bvh(i)(4)
-                bvo = bvh(i)(5)
-                bvp = bvh(i)(6)
-                amt = bvh(i)(7)
-                dcamt = bvh(i)(8)
-                sdamt = bvh(i)(9)
-                iamt = bvh(i)(10)
-                docnum = bvh(i)(11)
-                code = bvh(i)(12)
+            For i = 0 To 읽은전표.Count - 1
+                bdate = 읽은전표(i)(0)
+                gubn = 읽은전표(i)(1)
+                bvk = 읽은전표(i)(2)
+                buseo = 읽은전표(i)(3)
+                jangbu = 읽은전표(i)(4)
+                bvo = 읽은전표(i)(5)
+                bvp = 읽은전표(i)(6)
+                amt = 읽은전표(i)(7)
+                dcamt = 읽은전표(i)(8)
+                sdamt = 읽은전표(i)(9)
+                iamt = 읽은전표(i)(10)
+                docnum = 읽은전표(i)(11)
+                code = 읽은전표(i)(12)
                 ' The first entry dated MDAY1 or later ends this pass and marks where printing
                 ' starts. Entries after it are never folded into the opening balance, even if
                 ' their dates are earlier.
@@ -516,39 +516,39 @@ Partial Public Class CHOGE
                 beforeJEACC = drLEFT(MDAY1, 5)
                 With prt.fpS
                     .RowCount += 1
-                    buz = .RowCount - 1
-                    .Cells(buz, prt.pos("일자", True)).Text = "*** "
+                    계정원장출력행 = .RowCount - 1
+                    .Cells(계정원장출력행, prt.pos("일자", True)).Text = "*** "
                     ' A debit-side account shows the opening balance in the 월/일 columns; other
-                    ' accounts use 차변/대변잔액. bve starts from this balance and becomes the running
+                    ' accounts use 차변/대변잔액. 계정원장잔액 starts from this balance and becomes the running
                     ' balance.
                     If isCHA(mcode) Then
-                        bve = r재고자산
-                        bvr = bve
-                        .Cells(buz, prt.pos("월", True)).Text = TRG(bve, xxPICGUM, "         **전   기   이   월**")
-                        .Cells(buz, prt.pos("일", True)).Text = TRG(bve, xxPICGUM, "*******")
+                        계정원장잔액 = r재고자산
+                        bvr = 계정원장잔액
+                        .Cells(계정원장출력행, prt.pos("월", True)).Text = TRG(계정원장잔액, xxPICGUM, "         **전   기   이   월**")
+                        .Cells(계정원장출력행, prt.pos("일", True)).Text = TRG(계정원장잔액, xxPICGUM, "*******")
                     Else
-                        bve = r재고자산
-                        bvs = bve
-                        .Cells(buz, prt.pos("차변", True)).Text = TRG(bve, xxPICGUM, "         **전   기   이   월**")
-                        .Cells(buz, prt.pos("대변잔액", True)).Text = TRG(bve, xxPICGUM, "****************")
+                        계정원장잔액 = r재고자산
+                        bvs = 계정원장잔액
+                        .Cells(계정원장출력행, prt.pos("차변", True)).Text = TRG(계정원장잔액, xxPICGUM, "         **전   기   이   월**")
+                        .Cells(계정원장출력행, prt.pos("대변잔액", True)).Text = TRG(계정원장잔액, xxPICGUM, "****************")
                     End If
                 End With
             Else
                 ' Printing pass, from the first entry in the period to the end of the list.
-                For i = fposition To bvh.Count - 1
-                    bdate = bvh(i)(0)
-                    gubn = bvh(i)(1)
-                    bvk = bvh(i)(2)
-                    buseo = bvh(i)(3)
-                    jangbu = bvh(i)(4)
-                    bvo = bvh(i)(5)
-                    bvp = bvh(i)(6)
-                    amt = bvh(i)(7)
-                    dcamt = bvh(i)(8)
-                    sdamt = bvh(i)(9)
-                    iamt = bvh(i)(10)
-                    docnum = bvh(i)(11)
-                    code = bvh(i)(12)
+                For i = fposition To 읽은전표.Count - 1
+                    bdate = 읽은전표(i)(0)
+                    gubn = 읽은전표(i)(1)
+                    bvk = 읽은전표(i)(2)
+                    buseo = 읽은전표(i)(3)
+                    jangbu = 읽은전표(i)(4)
+                    bvo = 읽은전표(i)(5)
+                    bvp = 읽은전표(i)(6)
+                    amt = 읽은전표(i)(7)
+                    dcamt = 읽은전표(i)(8)
+                    sdamt = 읽은전표(i)(9)
+                    iamt = 읽은전표(i)(10)
+                    docnum = 읽은전표(i)(11)
+                    code = 읽은전표(i)(12)
 
                     ' The brought-forward row is written once, before the first printed entry.
                     ' beforeJEACC is set from that entry's date, so the first entry never triggers
@@ -557,18 +557,18 @@ Partial Public Class CHOGE
                         beforeJEACC = drLEFT(bdate, 5)
                         With prt.fpS
                             .RowCount += 1
-                            buz = .RowCount - 1
-                            .Cells(buz, prt.pos("일자", True)).Text = "*** "
+                            계정원장출력행 = .RowCount - 1
+                            .Cells(계정원장출력행, prt.pos("일자", True)).Text = "*** "
                             If isCHA(mcode) Then
-                                bve = r재고자산
-                                bvr = bve
-                                .Cells(buz, prt.pos("월", True)).Text = TRG(bve, xxPICGUM, "         **전   기   이   월**")
-                                .Cells(buz, prt.pos("일", True)).Text = TRG(bve, xxPICGUM, "*******")
+                                계정원장잔액 = r재고자산
+                                bvr = 계정원장잔액
+                                .Cells(계정원장출력행, prt.pos("월", True)).Text = TRG(계정원장잔액, xxPICGUM, "         **전   기   이   월**")
+                                .Cells(계정원장출력행, prt.pos("일", True)).Text = TRG(계정원장잔액, xxPICGUM, "*******")
                             Else
-                                bve = r재고자산
-                                bvs = bve
-                                .Cells(buz, prt.pos("차변", True)).Text = TRG(bve, xxPICGUM, "         **전   기   이   월**")
-                                .Cells(buz, prt.pos("대변잔액", True)).Text = TRG(bve, xxPICGUM, "****************")
+                                계정원장잔액 = r재고자산
+                                bvs = 계정원장잔액
+                                .Cells(계정원장출력행, prt.pos("차변", True)).Text = TRG(계정원장잔액, xxPICGUM, "         **전   기   이   월**")
+                                .Cells(계정원장출력행, prt.pos("대변잔액", True)).Text = TRG(계정원장잔액, xxPICGUM, "****************")
                             End If
                         End With
                     End If
@@ -578,21 +578,21 @@ Partial Public Class CHOGE
                             recentacc = bdate
                         End If
 
-                        ' On a date change, a row for the previous date shows bvt, bvu and bve.
-                        ' bve does not yet include the current entry, which is applied further
+                        ' On a date change, a row for the previous date shows bvt, bvu and 계정원장잔액.
+                        ' 계정원장잔액 does not yet include the current entry, which is applied further
                         ' down, so it is the balance at the end of the previous date. The row is
                         ' skipped when both totals are zero, but the totals are still reset.
                         If recentacc <> bdate Then
                             If bvt <> 0 Or bvu <> 0 Then
                                 With prt.fpS
                                     .RowCount += 1
-                                    buz = .RowCount - 1
+                                    계정원장출력행 = .RowCount - 1
 
-                                    .Cells(buz, prt.pos("일자", True)).Text = YEAR4(recentacc)
-                                    .Cells(buz, prt.pos("적요", True)).Text = "총   계 "
-                                    .Cells(buz, prt.pos("차변잔액", True)).Text = TRG(bvt, xxPICGUM)
-                                    .Cells(buz, prt.pos("대변잔액", True)).Text = TRG(bvu, xxPICGUM)
-                                    .Cells(buz, prt.pos("금액2", True)).Text = TRG(bve, xxPICGUM)
+                                    .Cells(계정원장출력행, prt.pos("일자", True)).Text = YEAR4(recentacc)
+                                    .Cells(계정원장출력행, prt.pos("적요", True)).Text = "총   계 "
+                                    .Cells(계정원장출력행, prt.pos("차변잔액", True)).Text = TRG(bvt, xxPICGUM)
+                                    .Cells(계정원장출력행, prt.pos("대변잔액", True)).Text = TRG(bvu, xxPICGUM)
+                                    .Cells(계정원장출력행, prt.pos("금액2", True)).Text = TRG(계정원장잔액, xxPICGUM)
                                 End With
                             End If
 
@@ -609,11 +609,11 @@ Partial Public Class CHOGE
                     If beforeJEACC <> drLEFT(bdate, 5) Then
                         With prt.fpS
                             .RowCount += 1
-                            buz = .RowCount - 1
-                            .Cells(buz, 0, buz, prt.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-                            .Cells(buz, prt.pos("일자", True)).Text = "      " & YEAR4(beforeJEACC)
-                            .Cells(buz, prt.pos("차변", True)).Text = TRG(bvv, xxPICGUM)
-                            .Cells(buz, prt.pos("대변잔액", True)).Text = TRG(bvw, xxPICGUM)
+                            계정원장출력행 = .RowCount - 1
+                            .Cells(계정원장출력행, 0, 계정원장출력행, prt.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+                            .Cells(계정원장출력행, prt.pos("일자", True)).Text = "      " & YEAR4(beforeJEACC)
+                            .Cells(계정원장출력행, prt.pos("차변", True)).Text = TRG(bvv, xxPICGUM)
+                            .Cells(계정원장출력행, prt.pos("대변잔액", True)).Text = TRG(bvw, xxPICGUM)
                             bvv = 0 '종계정금액
 
                             bvw = 0 '종계정금액
@@ -640,7 +640,7 @@ Partial Public Class CHOGE
                         acc = IIf(acc >= 1 And acc <= GURARR.GetUpperBound(0), acc, 1)
 
                     End If
-                    ' Each branch changes bve exactly as the opening pass changes r재고자산 and passes
+                    ' Each branch changes 계정원장잔액 exactly as the opening pass changes r재고자산 and passes
                     ' the amount to FCEACC with a first argument of 1 or 2. Where an amount can be
                     ' negative, its magnitude is passed with the other first argument.
                     Select Case gubn
@@ -655,10 +655,10 @@ Partial Public Class CHOGE
                                 jcode = 172
                             End If
                             If mcode = jcode Then
-                                bve += sdamt
+                                계정원장잔액 += sdamt
                                 FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                             ElseIf mcode = 138 And iamt <> 0 Then  '판매현금액
-                                bve += iamt
+                                계정원장잔액 += iamt
                                 FCEACC(2, bdate, gubn, amt, dcamt, iamt, docnum)
                             End If
 
@@ -673,10 +673,10 @@ Partial Public Class CHOGE
                                 jcode = 193
                             End If
                             If mcode = jcode Then
-                                bve += sdamt  '대변이므로
+                                계정원장잔액 += sdamt  '대변이므로
                                 FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                             ElseIf mcode = 56 And iamt <> 0 Then  '비지정입금누계
-                                bve += iamt
+                                계정원장잔액 += iamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, iamt, docnum)
                             End If
                         Case 3, 24
@@ -690,13 +690,13 @@ Partial Public Class CHOGE
                                 jcode = 172
                             End If
                             If mcode = jcode Then
-                                bve += sdamt
+                                계정원장잔액 += sdamt
                                 FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                             ElseIf mcode = 16 Then
-                                bve += sdamt + iamt
+                                계정원장잔액 += sdamt + iamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, sdamt + iamt, docnum)
                             ElseIf mcode = 138 And iamt <> 0 Then  '판매현금액
-                                bve += iamt
+                                계정원장잔액 += iamt
                                 FCEACC(2, bdate, gubn, amt, dcamt, iamt, docnum)
                             End If
                         Case 4, 16, 22, 26
@@ -711,13 +711,13 @@ Partial Public Class CHOGE
                                 jcode = 193
                             End If
                             If mcode = jcode Then
-                                bve += sdamt
+                                계정원장잔액 += sdamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                             ElseIf mcode = 126 Then
-                                bve += sdamt + iamt
+                                계정원장잔액 += sdamt + iamt
                                 FCEACC(2, bdate, gubn, amt, dcamt, sdamt + iamt, docnum)
                             ElseIf mcode = 56 And iamt <> 0 Then  '비지정입금누계
-                                bve += iamt
+                                계정원장잔액 += iamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, iamt, docnum)
 
                             End If
@@ -726,15 +726,15 @@ Partial Public Class CHOGE
                         Case 5, 21, 35
                             If mcode = acc Then
                                 If isCHA(acc) Then
-                                    bve -= sdamt
+                                    계정원장잔액 -= sdamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 Else
-                                    bve += sdamt
+                                    계정원장잔액 += sdamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 End If
                             ElseIf mcode = 16 And acc >= 1 And acc <= 9 Then  '외상매출금
-                                bve -= sdamt
-                                ' A negative sdamt still goes through bve -= sdamt, so the balance
+                                계정원장잔액 -= sdamt
+                                ' A negative sdamt still goes through 계정원장잔액 -= sdamt, so the balance
                                 ' rises. FCEACC gets the positive magnitude with 1 instead of 2.
                                 If sdamt > 0 Then
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
@@ -745,16 +745,16 @@ Partial Public Class CHOGE
                         Case 11
                             If mcode = acc Then
                                 If isCHA(acc) Then
-                                    bve -= sdamt + iamt
+                                    계정원장잔액 -= sdamt + iamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 Else
-                                    bve += sdamt + iamt
+                                    계정원장잔액 += sdamt + iamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 End If
                             ElseIf mcode = 16 And acc >= 1 And acc <= 9 Then  '외상매출금
                                 ' The balance moves by sdamt plus iamt, but only sdamt, or its
                                 ' magnitude, is passed to FCEACC.
-                                bve -= sdamt + iamt
+                                계정원장잔액 -= sdamt + iamt
                                 If sdamt > 0 Then
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 Else
@@ -764,14 +764,14 @@ Partial Public Class CHOGE
                         Case 6, 12, 20, 34, 36
                             If mcode = acc Then
                                 If (isCHA(acc)) Then
-                                    bve += sdamt
+                                    계정원장잔액 += sdamt
                                     FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 Else
-                                    bve -= sdamt
+                                    계정원장잔액 -= sdamt
                                     FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 End If
                             ElseIf mcode = 126 And acc >= 1 And acc <= 9 Then
-                                bve -= sdamt
+                                계정원장잔액 -= sdamt
                                 ' The mirror of kinds 5 and 35: positive sdamt goes with 1,
                                 ' negative with 2 and its magnitude.
                                 If sdamt > 0 Then
@@ -782,43 +782,43 @@ Partial Public Class CHOGE
                             End If
                         Case 7
                             If mcode = BI계정변환(Convert.ToInt32(amt), False) Then
-                                bve += sdamt
+                                계정원장잔액 += sdamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                             ElseIf mcode = 56 And iamt <> 0 Then  '비지정입금액
-                                bve += iamt
+                                계정원장잔액 += iamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, iamt, docnum)
                             ElseIf mcode = acc Then
                                 If isCHA(acc) Then
-                                    bve -= sdamt + iamt
+                                    계정원장잔액 -= sdamt + iamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 Else
-                                    bve += sdamt + iamt
+                                    계정원장잔액 += sdamt + iamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 End If
                             End If
                         Case 8
                             If mcode = BI계정변환(Convert.ToInt32(amt), False) Then
-                                bve += sdamt
+                                계정원장잔액 += sdamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                             ElseIf mcode = 56 And iamt <> 0 Then  '비지정입금액
-                                bve += iamt
+                                계정원장잔액 += iamt
                                 FCEACC(1, bdate, gubn, amt, dcamt, iamt, docnum)
                             ElseIf mcode = 132 And acc <= 9 And buseo > 0 Then  '은행
-                                bve += sdamt + iamt
+                                계정원장잔액 += sdamt + iamt
                                 FCEACC(2, bdate, gubn, amt, dcamt, sdamt + iamt, docnum)
                             ElseIf mcode = acc Then
                                 If isCHA(acc) Then
-                                    bve -= sdamt
+                                    계정원장잔액 -= sdamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                     ' For a debit-side account the iamt part goes through a second
                                     ' FCEACC call with amt -56, after the sdamt call. The total
                                     ' change is still sdamt plus iamt, as in the opening pass.
                                     If iamt <> 0 Then
-                                        bve -= iamt
+                                        계정원장잔액 -= iamt
                                         FCEACC(2, bdate, gubn, -56, dcamt, iamt, docnum)
                                     End If
                                 Else
-                                    bve += sdamt + iamt
+                                    계정원장잔액 += sdamt + iamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt + iamt, docnum)
                                 End If
 
@@ -829,22 +829,22 @@ Partial Public Class CHOGE
                             ' positive amount.
                             If mcode = 186 Then
                                 If sdamt > 0 Then
-                                    bve += sdamt
+                                    계정원장잔액 += sdamt
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 End If
                             ElseIf mcode = 126 Then
                                 If sdamt > 0 Then
-                                    bve -= sdamt
+                                    계정원장잔액 -= sdamt
                                     FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                                 End If
                             ElseIf mcode = 330 Then
                                 If sdamt < 0 Then
-                                    bve += sdamt * -1
+                                    계정원장잔액 += sdamt * -1
                                     FCEACC(1, bdate, gubn, amt, dcamt, sdamt * -1, docnum)
                                 End If
                             ElseIf mcode = 16 Then
                                 If sdamt < 0 Then
-                                    bve -= sdamt * -1
+                                    계정원장잔액 -= sdamt * -1
                                     FCEACC(2, bdate, gubn, amt, dcamt, sdamt * -1, docnum)
                                 End If
                             End If
@@ -854,20 +854,20 @@ Partial Public Class CHOGE
                             If svFACC_JEGO <> 3 Then
                                 If mcode = 209 Then
                                     If sdamt > 0 Then
-                                        bve -= sdamt
+                                        계정원장잔액 -= sdamt
 
                                         FCEACC(2, bdate, gubn, amt, dcamt, sdamt, docnum)
                                     Else
-                                        bve += sdamt
+                                        계정원장잔액 += sdamt
                                         FCEACC(1, bdate, gubn, amt, dcamt, sdamt * -1, docnum)
                                     End If
                                 ElseIf mcode = 51 Then
                                     If sdamt > 0 Then
-                                        bve += sdamt
+                                        계정원장잔액 += sdamt
 
                                         FCEACC(1, bdate, gubn, amt, dcamt, sdamt, docnum)
                                     Else
-                                        bve -= sdamt
+                                        계정원장잔액 -= sdamt
                                         FCEACC(2, bdate, gubn, amt, dcamt, sdamt * -1, docnum)
                                     End If
 
@@ -893,13 +893,13 @@ Partial Public Class CHOGE
                                 VATVAT = VATNET * 0.1
                             End If
                             If (mcode = 172) Then
-                                bve += VATNET
+                                계정원장잔액 += VATNET
                                 FCEACC(2, bdate, gubn, amt, dcamt, VATNET, docnum)
                             ElseIf (mcode = 138) Then
-                                bve += VATVAT
+                                계정원장잔액 += VATVAT
                                 FCEACC(2, bdate, gubn, amt, dcamt, VATVAT, docnum)
                             ElseIf (mcode = 16) Then
-                                bve += VATNET + VATVAT
+                                계정원장잔액 += VATNET + VATVAT
                                 FCEACC(1, bdate, gubn, amt, dcamt, VATNET + VATVAT, docnum)
                             End If
                         Case 18 And svFSONMAE = 1
@@ -920,13 +920,13 @@ Partial Public Class CHOGE
                             End If
 
                             If mcode = 172 Then
-                                bve -= VATNET
+                                계정원장잔액 -= VATNET
                                 FCEACC(1, bdate, gubn, amt, dcamt, VATNET, docnum)
                             ElseIf mcode = 138 Then
-                                bve -= VATVAT
+                                계정원장잔액 -= VATVAT
                                 FCEACC(1, bdate, gubn, amt, dcamt, VATVAT, docnum)
                             ElseIf mcode = 16 Then
-                                bve -= VATNET + VATVAT
+                                계정원장잔액 -= VATNET + VATVAT
                                 FCEACC(2, bdate, gubn, amt, dcamt, VATNET + VATVAT, docnum)
                             End If
 
@@ -934,10 +934,10 @@ Partial Public Class CHOGE
                             ' Net is sdamt less iamt, added to 172 with 2 or to 16 with 1.
                             VATNET = sdamt - iamt
                             If mcode = 172 Then
-                                bve += VATNET
+                                계정원장잔액 += VATNET
                                 FCEACC(2, bdate, gubn, amt, dcamt, VATNET, docnum)
                             ElseIf mcode = 16 Then
-                                bve += VATNET
+                                계정원장잔액 += VATNET
                                 FCEACC(1, bdate, gubn, amt, dcamt, VATNET, docnum)
 
                             End If
@@ -950,13 +950,13 @@ Partial Public Class CHOGE
             If rd총계정.Checked = True And (bvt <> 0 Or bvu <> 0) Then
                 With prt.fpS
                     .RowCount += 1
-                    buz = .RowCount - 1
+                    계정원장출력행 = .RowCount - 1
 
-                    .Cells(buz, prt.pos("일자", True)).Text = YEAR4(recentacc)
-                    .Cells(buz, prt.pos("적요", True)).Text = "총   계 "
-                    .Cells(buz, prt.pos("차변잔액", True)).Text = TRG(bvt, xxPICGUM)
-                    .Cells(buz, prt.pos("대변잔액", True)).Text = TRG(bvu, xxPICGUM)
-                    .Cells(buz, prt.pos("금액2", True)).Text = TRG(bve, xxPICGUM)
+                    .Cells(계정원장출력행, prt.pos("일자", True)).Text = YEAR4(recentacc)
+                    .Cells(계정원장출력행, prt.pos("적요", True)).Text = "총   계 "
+                    .Cells(계정원장출력행, prt.pos("차변잔액", True)).Text = TRG(bvt, xxPICGUM)
+                    .Cells(계정원장출력행, prt.pos("대변잔액", True)).Text = TRG(bvu, xxPICGUM)
+                    .Cells(계정원장출력행, prt.pos("금액2", True)).Text = TRG(계정원장잔액, xxPICGUM)
 
                 End With
             End If
@@ -965,17 +965,17 @@ Partial Public Class CHOGE
             ' starred row with the opening balance kept in bvr or bvs.
             With prt.fpS
                 .RowCount += 1
-                buz = .RowCount - 1
-                .Cells(buz, 0, buz, prt.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-                .Cells(buz, prt.pos("일자", True)).Text = "      " & YEAR4(beforeJEACC)
-                .Cells(buz, prt.pos("차변", True)).Text = TRG(bvv, xxPICGUM)
-                .Cells(buz, prt.pos("대변잔액", True)).Text = TRG(bvw, xxPICGUM)
+                계정원장출력행 = .RowCount - 1
+                .Cells(계정원장출력행, 0, 계정원장출력행, prt.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+                .Cells(계정원장출력행, prt.pos("일자", True)).Text = "      " & YEAR4(beforeJEACC)
+                .Cells(계정원장출력행, prt.pos("차변", True)).Text = TRG(bvv, xxPICGUM)
+                .Cells(계정원장출력행, prt.pos("대변잔액", True)).Text = TRG(bvw, xxPICGUM)
                 .RowCount += 1
-                buz = .RowCount - 1
-                .Cells(buz, 0, buz, prt.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-                .Cells(buz, prt.pos("일자", True)).Text = "********  " & YEAR4(beforeJEACC)
-                .Cells(buz, prt.pos("차변", True)).Text = TRG(bvr, xxPICGUM)
-                .Cells(buz, prt.pos("대변잔액", True)).Text = TRG(bvs, xxPICGUM)
+                계정원장출력행 = .RowCount - 1
+                .Cells(계정원장출력행, 0, 계정원장출력행, prt.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+                .Cells(계정원장출력행, prt.pos("일자", True)).Text = "********  " & YEAR4(beforeJEACC)
+                .Cells(계정원장출력행, prt.pos("차변", True)).Text = TRG(bvr, xxPICGUM)
+                .Cells(계정원장출력행, prt.pos("대변잔액", True)).Text = TRG(bvs, xxPICGUM)
                 ' When rd현금품목 is checked, the two amount columns are relabelled in the header.
                 If (rd현금품목.Checked = True) Then
                     .ColumnHeader.Cells(0, prt.pos("차변", True)).Text = "판매"

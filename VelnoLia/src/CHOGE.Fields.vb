@@ -8,9 +8,9 @@ Partial Public Class CHOGE
     Dim bd As OleDbCommand
     Dim BB2 As OleDbDataReader
     Dim sql3, sql4 As String
-    Dim rrr As Integer                          '출력행
-    Dim rrrr, rrrrr, rrrrrr As Decimal          '잔액, 차변누계, 대변누계
-    Dim wwvv As String                          '이전 과목
+    Dim 원장출력행 As Integer                          '출력행
+    Dim 원장잔액, 차변누계, 대변누계 As Decimal          '잔액, 차변누계, 대변누계
+    Dim 이전과목 As String                          '이전 과목
     Dim hjasungdon As Decimal                   '이월액
     Dim hjasungCol As ArrayList                 '읽은 자료
     Dim hjasungDebt, hjasungMoney As Integer
@@ -18,12 +18,12 @@ Partial Public Class CHOGE
 
     '대차대조표(F계정원장) 작업변수
     Dim mgr30 As New OleDbConnection(config.ConnStr)
-    Dim bvf As String                           '쿼리문
-    Dim bvh As ArrayList                        '읽은 전표
+    Dim 계정원장쿼리 As String                           '쿼리문
+    Dim 읽은전표 As ArrayList                        '읽은 전표
     Dim bvk, bvl As Integer
     Dim bvo, bvp As String
-    Dim buz As Integer                          '출력행
-    Dim bve As Decimal                          '잔액
+    Dim 계정원장출력행 As Integer                          '출력행
+    Dim 계정원장잔액 As Decimal                          '잔액
     Dim bvr, bvs, bvt, bvu, bvv, bvw As Decimal '총계정금액, 종계정금액
 
     '자금출납부(F자금출납부) 작업변수

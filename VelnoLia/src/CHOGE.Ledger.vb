@@ -9,7 +9,7 @@ Partial Public Class CHOGE
     ''' Fills the print form a with the ledger for MDAY1 to MDAY2: it checks the period, compares
     ''' the opening-balance split, loads matching entries from each yearly table into hjasungCol,
     ''' then writes a carry-forward row, one row per entry or group, and a totals row before showing
-    ''' the form. Working values such as bd, BB2, rrr, rrrr, wwvv and the hjasung fields are
+    ''' the form. Working values such as bd, BB2, 원장출력행, 원장잔액, 이전과목 and the hjasung fields are
     ''' class-level and are assigned here before they are read.
     ''' </summary>
     Private Sub F현금원장(ByVal a As frmPRINT)
@@ -111,30 +111,30 @@ Partial Public Class CHOGE
             util.SIGN("출력할 신용카드사용내역이 없습니다", 2, "출력대상")
             Exit Sub
         End If
-        ' rrrrr accumulates the income total and rrrrrr the expense total for the totals row.
-        ' rrrr, set below, is the running balance.
-        rrrrr = 0 : rrrrrr = 0
+        ' 차변누계 accumulates the income total and 대변누계 the expense total for the totals row.
+        ' 원장잔액, set below, is the running balance.
+        차변누계 = 0 : 대변누계 = 0
         a.fpS.RowCount = 0
         For idx = 0 To hjasungCol.Count - 1
             ' The first pass adds the carry-forward row ahead of the first entry's row. The
             ' opening balance goes into 이월액 or 순금액, depending on the layout chosen by rd현금품목.
             If idx = 0 Then
                 a.fpS.RowCount += 1
-                rrr = a.fpS.RowCount - 1
-                rrrr = hjasungdon
+                원장출력행 = a.fpS.RowCount - 1
+                원장잔액 = hjasungdon
                 If Me.rd현금품목.Checked Then
-                    a.fpS.Cells(rrr, a.pos("사용일자")).Text = MDAY1
-                    a.fpS.Cells(rrr, a.pos("적요")).Text = "  전월(전년)이월"
-                    a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                    a.fpS.Cells(원장출력행, a.pos("사용일자")).Text = MDAY1
+                    a.fpS.Cells(원장출력행, a.pos("적요")).Text = "  전월(전년)이월"
+                    a.fpS.Cells(원장출력행, a.pos("이월액")).Text = util.TRG(원장잔액, config.xxPICGUM)
                 Else
-                    a.fpS.Cells(rrr, a.pos("꼬리")).Text = "전월(전년)이월"
-                    a.fpS.Cells(rrr, a.pos("순금액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                    a.fpS.Cells(원장출력행, a.pos("꼬리")).Text = "전월(전년)이월"
+                    a.fpS.Cells(원장출력행, a.pos("순금액")).Text = util.TRG(원장잔액, config.xxPICGUM)
                 End If
-                a.fpS.Cells(rrr, a.pos("적요")).ColumnSpan = 2
-                a.fpS.Cells(rrr, a.pos("적요")).HorizontalAlignment = CellHorizontalAlignment.Center
-                ' wwvv holds the last printed kwamok, and this placeholder differs from real
+                a.fpS.Cells(원장출력행, a.pos("적요")).ColumnSpan = 2
+                a.fpS.Cells(원장출력행, a.pos("적요")).HorizontalAlignment = CellHorizontalAlignment.Center
+                ' 이전과목 holds the last printed kwamok, and this placeholder differs from real
                 ' subjects so the first entry always prints its subject.
-                wwvv = "ㅉㅉㅉㅉ"
+                이전과목 = "ㅉㅉㅉㅉ"
             End If
             kwamok = hjasungCol(idx)(0)
             excode2 = CType(hjasungCol(idx)(1), Integer)
@@ -273,79 +273,79 @@ Partial Public Class CHOGE
 
             End If
             a.fpS.RowCount += 1
-            rrr = a.fpS.RowCount - 1
+            원장출력행 = a.fpS.RowCount - 1
             If Me.rd현금품목.Checked Then
                 ' In the itemised layout the subject is written only when it changes, so
                 ' consecutive entries with the same kwamok show it once.
-                If wwvv <> kwamok Then
-                    a.fpS.Cells(rrr, a.pos("과목")).Text = kwamok
-                    wwvv = kwamok
+                If 이전과목 <> kwamok Then
+                    a.fpS.Cells(원장출력행, a.pos("과목")).Text = kwamok
+                    이전과목 = kwamok
                 End If
-                a.fpS.Cells(rrr, a.pos("적요")).Text = MainUt.KSTR2(excode2)
+                a.fpS.Cells(원장출력행, a.pos("적요")).Text = MainUt.KSTR2(excode2)
                 ' This 지출액 value is overwritten whenever a later branch writes an amount to the
                 ' same cell.
-                a.fpS.Cells(rrr, a.pos("지출액")).Text = hjasungJewhan
+                a.fpS.Cells(원장출력행, a.pos("지출액")).Text = hjasungJewhan
                 ' Code 7 rows prefix the description with 공제: and the BISTR text for mjumsu, with
                 ' "==" passed through STRT.
                 If excode2 = 7 Then
-                    a.fpS.Cells(rrr, a.pos("비목")).Text = "공제:" & util.STRT(MainUt.BISTR(mjumsu, 5, 12, ""), "==", "") & "  " & strt.Trim
+                    a.fpS.Cells(원장출력행, a.pos("비목")).Text = "공제:" & util.STRT(MainUt.BISTR(mjumsu, 5, 12, ""), "==", "") & "  " & strt.Trim
                 Else
-                    a.fpS.Cells(rrr, a.pos("비목")).Text = strt.Trim
+                    a.fpS.Cells(원장출력행, a.pos("비목")).Text = strt.Trim
                 End If
                 ' The amount branches below write to the same 수입액 and 지출액 cells, so these
                 ' quantities can be replaced.
                 If excode2 = 1 Or excode2 = 2 Then
-                    a.fpS.Cells(rrr, a.pos("수입액")).Text = util.TRA(mjumsu, config.xxPICEA)
-                    a.fpS.Cells(rrr, a.pos("지출액")).Text = util.TRA(mjumsu1, config.xxPICPR)
+                    a.fpS.Cells(원장출력행, a.pos("수입액")).Text = util.TRA(mjumsu, config.xxPICEA)
+                    a.fpS.Cells(원장출력행, a.pos("지출액")).Text = util.TRA(mjumsu1, config.xxPICPR)
                 End If
             Else
-                a.fpS.Cells(rrr, a.pos("과목")).Text = kwamok
-                a.fpS.Cells(rrr, a.pos("적요")).Text = hjasungJewhan
+                a.fpS.Cells(원장출력행, a.pos("과목")).Text = kwamok
+                a.fpS.Cells(원장출력행, a.pos("적요")).Text = hjasungJewhan
                 If excode2 = 7 Then
-                    a.fpS.Cells(rrr, a.pos("순금액")).Text = "공제:" & util.STRT(MainUt.BISTR(mjumsu, 5, 12, ""), "==", "") & "  " & strt.Trim
+                    a.fpS.Cells(원장출력행, a.pos("순금액")).Text = "공제:" & util.STRT(MainUt.BISTR(mjumsu, 5, 12, ""), "==", "") & "  " & strt.Trim
                 Else
-                    a.fpS.Cells(rrr, a.pos("순금액")).Text = strt.Trim
+                    a.fpS.Cells(원장출력행, a.pos("순금액")).Text = strt.Trim
                 End If
             End If
             ' Only the first matching branch runs, so branch order decides how an entry counts.
             ' Grouped code 1 adds sum2 to the balance and the income total, writing sum2 to 수입액
             ' and the balance to 이월액.
             If Me.ck건별합산.Checked And excode2 = 1 Then
-                rrrr = rrrr + sum2
-                rrrrr = rrrrr + sum2
-                a.fpS.Cells(rrr, a.pos("수입액")).Text = util.TRG(sum2, config.xxPICGUM)
-                a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                원장잔액 = 원장잔액 + sum2
+                차변누계 = 차변누계 + sum2
+                a.fpS.Cells(원장출력행, a.pos("수입액")).Text = util.TRG(sum2, config.xxPICGUM)
+                a.fpS.Cells(원장출력행, a.pos("이월액")).Text = util.TRG(원장잔액, config.xxPICGUM)
             ElseIf Me.ck건별합산.Checked And excode2 = 2 Then
-                rrrr = rrrr + sum2 * -1
-                rrrrrr = rrrrrr + sum2
-                a.fpS.Cells(rrr, a.pos("지출액")).Text = util.TRG(sum2, config.xxPICGUM)
-                a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                원장잔액 = 원장잔액 + sum2 * -1
+                대변누계 = 대변누계 + sum2
+                a.fpS.Cells(원장출력행, a.pos("지출액")).Text = util.TRG(sum2, config.xxPICGUM)
+                a.fpS.Cells(원장출력행, a.pos("이월액")).Text = util.TRG(원장잔액, config.xxPICGUM)
             ElseIf (excode2 = 5 Or excode2 = 6 Or excode2 = 11 Or excode2 = 12) And (mjumsu = 10 And mjumsu1 = 10) Then
-                rrrrr = rrrrr + (mgumAmt + mtgumAmt)
-                rrrrrr = rrrrrr + (mgumAmt + mtgumAmt)
-                a.fpS.Cells(rrr, a.pos("지출액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
-                a.fpS.Cells(rrr, a.pos("순금액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
-                a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                차변누계 = 차변누계 + (mgumAmt + mtgumAmt)
+                대변누계 = 대변누계 + (mgumAmt + mtgumAmt)
+                a.fpS.Cells(원장출력행, a.pos("지출액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
+                a.fpS.Cells(원장출력행, a.pos("순금액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
+                a.fpS.Cells(원장출력행, a.pos("이월액")).Text = util.TRG(원장잔액, config.xxPICGUM)
             ElseIf excode2 = 1 Or excode2 = 5 Or excode2 = 11 And mjumsu = 10 Or excode2 = 12 And mjumsu = 10 Or excode2 = 29 Then
-                rrrr = rrrr + (mgumAmt + mtgumAmt)
-                rrrrr = rrrrr + (mgumAmt + mtgumAmt)
-                a.fpS.Cells(rrr, a.pos("수입액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
-                a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                원장잔액 = 원장잔액 + (mgumAmt + mtgumAmt)
+                차변누계 = 차변누계 + (mgumAmt + mtgumAmt)
+                a.fpS.Cells(원장출력행, a.pos("수입액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
+                a.fpS.Cells(원장출력행, a.pos("이월액")).Text = util.TRG(원장잔액, config.xxPICGUM)
             ElseIf excode2 = 2 Or excode2 = 6 Or excode2 = 7 Or excode2 = 11 And mjumsu1 = 10 Or excode2 = 12 And mjumsu1 = 10 Or excode2 = 30 Then
-                rrrr = rrrr + (mgumAmt + mtgumAmt) * -1
-                rrrrrr = rrrrrr + (mgumAmt + mtgumAmt)
-                a.fpS.Cells(rrr, a.pos("지출액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
-                a.fpS.Cells(rrr, a.pos("이월액")).Text = util.TRG(rrrr, config.xxPICGUM)
+                원장잔액 = 원장잔액 + (mgumAmt + mtgumAmt) * -1
+                대변누계 = 대변누계 + (mgumAmt + mtgumAmt)
+                a.fpS.Cells(원장출력행, a.pos("지출액")).Text = util.TRG(mgumAmt + mtgumAmt, config.xxPICGUM)
+                a.fpS.Cells(원장출력행, a.pos("이월액")).Text = util.TRG(원장잔액, config.xxPICGUM)
             End If
 
         Next
         ' The totals row sits below the last entry, with a top border across every column.
-        a.fpS.RowCount += 1 : rrr = a.fpS.RowCount - 1
-        a.fpS.Cells(rrr, 0, rrr, a.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
+        a.fpS.RowCount += 1 : 원장출력행 = a.fpS.RowCount - 1
+        a.fpS.Cells(원장출력행, 0, 원장출력행, a.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
         '결과
-        a.fpS.Cells(rrr, 0).Text = "합  계"
-        a.fpS.Cells(rrr, a.pos("수입액")).Text = util.TRG(rrrrr, config.xxPICGUM)
-        a.fpS.Cells(rrr, a.pos("지출액")).Text = util.TRG(rrrrrr, config.xxPICGUM)
+        a.fpS.Cells(원장출력행, 0).Text = "합  계"
+        a.fpS.Cells(원장출력행, a.pos("수입액")).Text = util.TRG(차변누계, config.xxPICGUM)
+        a.fpS.Cells(원장출력행, a.pos("지출액")).Text = util.TRG(대변누계, config.xxPICGUM)
         ' In the itemised layout, both header cells get the same carry-forward title.
         If Me.rd현금품목.Checked Then
             a.fpS.ColumnHeader.Cells(0, a.pos("이월액")).Text = "전월(전년)이월액"

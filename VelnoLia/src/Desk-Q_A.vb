@@ -5,8 +5,8 @@ Partial Public Class Desk서비스메신저
     ''' <summary>
     ''' Rebuilds the request queue from the server. It picks an extra SQL condition from the search
     ''' mode `a` (0 means the choice in cb검색조건) and the search text, runs the query, and leaves the
-    ''' screen untouched when the result equals the previous snapshot hqc cell by cell. Otherwise it
-    ''' copies the result into hqd and hqc, filters hqd's view by the checked menu item, sizes fpS,
+    ''' screen untouched when the result equals the previous snapshot 이전조회표 cell by cell. Otherwise it
+    ''' copies the result into 화면조회표 and 이전조회표, filters 화면조회표's view by the checked menu item, sizes fpS,
     ''' and walks the view twice: first calling or reserved rows, then the rest, passing each row's
     ''' running position to F행표시. Row values reach F행표시 only through shared fields such as hqq, hqx
     ''' and hqv, so each pass reloads them from the current row before that call. Two passes over
@@ -31,7 +31,7 @@ Partial Public Class Desk서비스메신저
         ' Modes 0 and -2 match customer names by prefix. Single quotes are doubled so the typed
         ' text stays inside the SQL literal.
         If (a = 0 OrElse a = -2) AndAlso Me.tb검색.Text.Trim <> "" Then
-            hqh = " and (고객명 like '" & Me.tb검색.Text.Trim.Replace("'", "''") & "%'" + _
+            검색조건절 = " and (고객명 like '" & Me.tb검색.Text.Trim.Replace("'", "''") & "%'" + _
                   ")"
         ElseIf a = -3 AndAlso Me.tb검색.Text.Trim <> "" Then
             ' The dashes and underscores are removed from the text box itself, so the user sees
@@ -40,24 +40,24 @@ Partial Public Class Desk서비스메신저
             tb검색.Text = util.STRT(tb검색.Text, "-", "")
             tb검색.Text = util.STRT(tb검색.Text, "_", "")
             '내선번호로 검색한다.
-            hqh = " and (내선번호 like '%" + tb검색.Text.Trim.Replace("'", "''") + _
+            검색조건절 = " and (내선번호 like '%" + tb검색.Text.Trim.Replace("'", "''") + _
                 "%' and sdate>='" + sDate + _
                 "' and sdate<='" + sDate + _
                 "' )"
         ElseIf a = 1 AndAlso Me.tb검색.Text.Trim <> "" Then
-            hqh = " and (거래처코드 ='" & Me.tb검색.Text.Trim.Replace("'", "''") & "'" + _
+            검색조건절 = " and (거래처코드 ='" & Me.tb검색.Text.Trim.Replace("'", "''") & "'" + _
                 ")"
         ElseIf a = 2 AndAlso Me.tb검색.Text.Trim <> "" Then
-            hqh = " and (서비스번호 ='" & Me.tb검색.Text.Trim.Replace("'", "''") & "'" + _
+            검색조건절 = " and (서비스번호 ='" & Me.tb검색.Text.Trim.Replace("'", "''") & "'" + _
                 ")"
         ElseIf a = 3 AndAlso Me.tb검색.Text.Trim <> "" Then
             ' Modes 3 and 4 let F멀티조건SQL build the condition on the body text or the answer text.
-            hqh = F멀티조건SQL("본문내용", Me.tb검색.Text.Trim)
+            검색조건절 = F멀티조건SQL("본문내용", Me.tb검색.Text.Trim)
         ElseIf a = 4 AndAlso Me.tb검색.Text.Trim <> "" Then
-            hqh = F멀티조건SQL("답변내용", Me.tb검색.Text.Trim)
+            검색조건절 = F멀티조건SQL("답변내용", Me.tb검색.Text.Trim)
         ElseIf a = 50 AndAlso Me.tb검색.Text.Trim <> "" Then
             ' Mode 50 requires the text in both 주요설명 and 상호, using util.SQL대표자_상호 for each column.
-            hqh = " and " + _
+            검색조건절 = " and " + _
                 util.SQL대표자_상호("주요설명", Me.tb검색.Text.Trim) + _
                 " and " + _
                 util.SQL대표자_상호("상호", Me.tb검색.Text.Trim) + _
@@ -65,11 +65,11 @@ Partial Public Class Desk서비스메신저
         ElseIf Me.ctm모바일신청.Checked Then
             ' With no search text, the mobile menu item keeps only rows without a customer code
             ' requested on the picked date.
-            hqh = " and (ISNULL(거래처코드,'')='' and 요청명안 >='" & sDate & "' and 요청명안 <='" & sDate & "')"
+            검색조건절 = " and (ISNULL(거래처코드,'')='' and 요청명안 >='" & sDate & "' and 요청명안 <='" & sDate & "')"
         Else
             ' In the default case a row is kept when it has a customer code or was requested on
             ' the picked date.
-            hqh = " and (ISNULL(거래처코드,'')<>'' or (요청명안 >='" & sDate & "' and 요청명안 <='" & sDate & "'))  "
+            검색조건절 = " and (ISNULL(거래처코드,'')<>'' or (요청명안 >='" & sDate & "' and 요청명안 <='" & sDate & "'))  "
         End If
 
         ' At most 2000 rows are fetched unless the full view is chosen below.
@@ -89,59 +89,59 @@ Partial Public Class Desk서비스메신저
 
         If b전체보기 Then
 
-            ' The query is hrn followed by the condition hqh, newest receipt first.
-            sSQL = "select " + hrn + " " + hqh + " order by 접수시간 desc"
+            ' The query is hrn followed by the condition 검색조건절, newest receipt first.
+            sSQL = "select " + hrn + " " + 검색조건절 + " order by 접수시간 desc"
 
         Else
 
-            sSQL = "select top " + CStr(iMaxN) + " " + hrn + " " + hqh + " order by 접수시간 desc"
+            sSQL = "select top " + CStr(iMaxN) + " " + hrn + " " + 검색조건절 + " order by 접수시간 desc"
         End If
 
         Try
-            ' If the query fails, the error is reported and hqe keeps the table from the previous
+            ' If the query fails, the error is reported and 읽은조회표 keeps the table from the previous
             ' call.
-            hqe = UtilWebService.QryHome(sSQL, False)
+            읽은조회표 = UtilWebService.QryHome(sSQL, False)
         Catch ex As Exception
             util.F에러리포트("select " + sSQL + vbCrLf + ex.Message, , False)
         End Try
 
         ' An empty result leaves the grid, counters and labels as they were.
-        If hqe.Rows.Count = 0 Then
+        If 읽은조회표.Rows.Count = 0 Then
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
 
         '신규 데이타 출력준비
         If b전체보기 Then
-            hqe.DefaultView.Sort = "QA완료" + " ASC" + ", 접수시간" + " DESC"
+            읽은조회표.DefaultView.Sort = "QA완료" + " ASC" + ", 접수시간" + " DESC"
         Else
-            hqe.DefaultView.Sort = "QA확정건" + " DESC" + ", 접수시간" + " DESC"
+            읽은조회표.DefaultView.Sort = "QA확정건" + " DESC" + ", 접수시간" + " DESC"
         End If
 
 
-        ' Unless hqb forces a redraw, a result with the same row count is compared with hqc cell
+        ' Unless hqb forces a redraw, a result with the same row count is compared with 이전조회표 cell
         ' by cell, by index on Rows, so view sorting does not affect it. Example: 30 rows in both
         ' and one differing cell sets bChg and redraws; no difference returns early and the grid
         ' is untouched. The "보기" column is never compared.
         If Not hqb Then
-            If hqe.Rows.Count > 0 AndAlso hqe.Rows.Count = hqc.Rows.Count Then
+            If 읽은조회표.Rows.Count > 0 AndAlso 읽은조회표.Rows.Count = 이전조회표.Rows.Count Then
                 Dim bChg As Boolean
-                For n = 0 To hqe.Rows.Count - 1
-                    For m = 0 To hqe.Columns.Count - 1
+                For n = 0 To 읽은조회표.Rows.Count - 1
+                    For m = 0 To 읽은조회표.Columns.Count - 1
                         Dim oValue As Object, oPValue As Object
-                        Select Case hqe.Columns(m).ColumnName.ToLower
+                        Select Case 읽은조회표.Columns(m).ColumnName.ToLower
                             Case "완료답변보기", "정보열람", "대기상태(내용분류)"
-                                oValue = util.NullToStr(hqe.Rows(n)(m))
-                                oPValue = util.NullToStr(hqc.Rows(n)(m))
+                                oValue = util.NullToStr(읽은조회표.Rows(n)(m))
+                                oPValue = util.NullToStr(이전조회표.Rows(n)(m))
                             Case "문의건수", "선작성필수항목수"
-                                oValue = util.NullToNum(hqe.Rows(n)(m))
-                                oPValue = util.NullToNum(hqc.Rows(n)(m))
+                                oValue = util.NullToNum(읽은조회표.Rows(n)(m))
+                                oPValue = util.NullToNum(이전조회표.Rows(n)(m))
                             Case "보기"
                                 oValue = ""
                                 oPValue = ""
                             Case Else
-                                oValue = util.NullToStr(hqe.Rows(n)(m))
-                                oPValue = util.NullToStr(hqc.Rows(n)(m))
+                                oValue = util.NullToStr(읽은조회표.Rows(n)(m))
+                                oPValue = util.NullToStr(이전조회표.Rows(n)(m))
                         End Select
                         ' Both sides are Objects, so the comparison binds at run time; columns
                         ' passed through NullToNum are compared as numbers.
@@ -175,10 +175,10 @@ Partial Public Class Desk서비스메신저
         Dim al용지주문이력 = New ArrayList
         sFilter = Nothing
 
-        ' hqd gets its own copy so its filter and sort leave hqe's view alone. hqc becomes the
+        ' 화면조회표 gets its own copy so its filter and sort leave 읽은조회표's view alone. 이전조회표 becomes the
         ' snapshot for the next call's comparison.
-        hqd = hqe.Copy()
-        hqc = hqe.Copy()
+        화면조회표 = 읽은조회표.Copy()
+        이전조회표 = 읽은조회표.Copy()
 
 
         ' Modes -3 to 4 with search text leave sFilter as Nothing and show every fetched row. Only
@@ -240,21 +240,21 @@ Partial Public Class Desk서비스메신저
         sFilter = util.STRT(sFilter, " and Lookstatement5 like '2012%'", "")
 
         ' A filter of Nothing shows all rows in the view.
-        hqd.DefaultView.RowFilter = sFilter
+        화면조회표.DefaultView.RowFilter = sFilter
         If b전체보기 Then
-            hqd.DefaultView.Sort = "진행상태값" + " ASC" + ", 등록시간" + " DESC"
+            화면조회표.DefaultView.Sort = "진행상태값" + " ASC" + ", 등록시간" + " DESC"
         Else
-            hqd.DefaultView.Sort = "확정건" + " DESC" + ", 접수시간" + " DESC"
+            화면조회표.DefaultView.Sort = "확정건" + " DESC" + ", 접수시간" + " DESC"
         End If
 
         ' The grid is emptied before resizing only when its row count changes; otherwise existing
         ' rows are reused.
-        If fpS.RowCount <> hqd.DefaultView.Count Then fpS.RowCount = 0
-        fpS.RowCount = hqd.DefaultView.Count
+        If fpS.RowCount <> 화면조회표.DefaultView.Count Then fpS.RowCount = 0
+        fpS.RowCount = 화면조회표.DefaultView.Count
 
         ' First pass: only rows whose status is 통화중 or 고객통화중, or whose 진행상태 starts with "예약#".
-        For n = 0 To hqd.DefaultView.Count - 1
-            Dim dr = hqd.DefaultView(n)
+        For n = 0 To 화면조회표.DefaultView.Count - 1
+            Dim dr = 화면조회표.DefaultView(n)
             hqx = util.NullToStr(dr("진행상태값"))
             hqt = util.NullToStr(dr("진행상태"))
             hqo = util.NullToStr(dr("등록시간"))
@@ -294,8 +294,8 @@ Partial Public Class Desk서비스메신저
                     ' in brackets, replaces the company name in hqz before F행표시 is called.
                     n금일건방해받음 += 1
                     b금일건확인 = True
-                    For m = 0 To hqe.DefaultView.Count - 1
-                        Dim drKeep = hqe.DefaultView(m)
+                    For m = 0 To 읽은조회표.DefaultView.Count - 1
+                        Dim drKeep = 읽은조회표.DefaultView(m)
                         If hqq = util.NullToStr(drKeep("거래처코드")) AndAlso util.NullToStr(drKeep("진행상태값")) <> "완료답변" AndAlso util.NullToStr(drKeep("서비스번호")) <> "" Then
                             hqz = "(" + util.NullToStr(drKeep("서비스번호")) + ")"
                             Exit For
@@ -353,8 +353,8 @@ Partial Public Class Desk서비스메신저
             End If
         Next
         ' Second pass: exactly the rows the first pass skipped, numbered after them.
-        For n = 0 To hqd.DefaultView.Count - 1
-            Dim dr = hqd.DefaultView(n)
+        For n = 0 To 화면조회표.DefaultView.Count - 1
+            Dim dr = 화면조회표.DefaultView(n)
             hqx = util.NullToStr(dr("진행상태값"))
             hqt = util.NullToStr(dr("진행상태"))
             If Not hqx = "통화중" And Not hqx = "고객통화중" And Not util.drLEFT(hqt, 3) = "예약#" Then
@@ -389,8 +389,8 @@ Partial Public Class Desk서비스메신저
 
         ' Runs over the unfiltered result. It counts rows whose CustClass starts with "전" and
         ' collects the distinct 진행상태 texts, whose count goes into lb당일.
-        For n = 0 To hqe.DefaultView.Count - 1
-            Dim dr = hqe.DefaultView(n)
+        For n = 0 To 읽은조회표.DefaultView.Count - 1
+            Dim dr = 읽은조회표.DefaultView(n)
 
             hrf = util.NullToStr(dr("CustClass"))
             If util.SUBS(hrf, 1, 1) = "전" Then
@@ -415,8 +415,8 @@ Partial Public Class Desk서비스메신저
         Next
 
         ' Waiting-time pass over the unfiltered result.
-        For n = 0 To hqe.DefaultView.Count - 1
-            Dim dr = hqe.DefaultView(n)
+        For n = 0 To 읽은조회표.DefaultView.Count - 1
+            Dim dr = 읽은조회표.DefaultView(n)
 
             hrf = util.NullToStr(dr("CustClass"))
 
@@ -435,7 +435,7 @@ Partial Public Class Desk서비스메신저
             '푸쉬메시징 접수시각 통일
             If ctm푸쉬알람서비스.Checked AndAlso hqx = "접수완료" Then
                 ' 대기시간sec용 keeps the longest wait among received rows. Once it exceeds 60 and more
-                ' than 60 seconds have passed since hpn, hsv gets the customer code and hpn
+                ' than 60 seconds have passed since 마지막조회시각, hsv gets the customer code and 마지막조회시각
                 ' restarts the interval.
                 ap = util.F시간차(hqo, util.DTOC4(config.x서버시계, False) & " " + util.drLEFT(Format(config.x서버시계, "HH:mm:ss"), 5))
                 If ap > 대기시간sec용 Then
@@ -443,12 +443,12 @@ Partial Public Class Desk서비스메신저
                 End If
                 If 대기시간sec용 > 60 Then
 
-                    Dim ts As TimeSpan = Now.Subtract(hpn)
+                    Dim ts As TimeSpan = Now.Subtract(마지막조회시각)
                     Dim mi As Integer = CInt(ts.TotalSeconds)
                     If mi > 60 Then
                         ' 60 초 이상 걸린 경우를 대비하여, 알림창 띄우기
                         hsv(hqq)
-                        hpn = Now
+                        마지막조회시각 = Now
                         대기시간sec용 = ap
                     End If
                 End If
@@ -497,12 +497,12 @@ Partial Public Class Desk서비스메신저
         If is보조창모드 Then
             Text = Me.tb검색.Text + "        " + CStr(n전자인증서접수) + "/" + _
                 CStr(fpS.RowCount) + "/" + _
-                CStr(hqe.Rows.Count) + " "
+                CStr(읽은조회표.Rows.Count) + " "
         Else
             Text = "Total :" + CStr(n금일건방해받음) + "/" + _
                 CStr(n전자인증서접수) + "/" + _
                 CStr(fpS.RowCount) + "/" + _
-                CStr(hqe.Rows.Count) + " "
+                CStr(읽은조회표.Rows.Count) + " "
         End If
         '행정품목
 
@@ -536,7 +536,7 @@ Partial Public Class Desk서비스메신저
         ' Format is classified count / distinct statuses / fetched rows = classified plus fetched.
         ' Example: 12/5/40=52.
         lb당일.Text = CStr(table1.Rows.Count) + "/" + CStr(al시작취소.Count) + "/" + _
-            CStr(hqe.Rows.Count) + "=" + CStr(table1.Rows.Count + hqe.Rows.Count) + " "
+            CStr(읽은조회표.Rows.Count) + "=" + CStr(table1.Rows.Count + 읽은조회표.Rows.Count) + " "
         config.xDeskQNA_lb당일 = lb당일.Text
         '평균처리시간
         Dim dtms As TimeSpan

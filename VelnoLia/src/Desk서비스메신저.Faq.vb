@@ -5,9 +5,9 @@ Partial Public Class Desk서비스메신저
     Inherits System.Windows.Forms.Form
 
     Dim hqf As DataTable, hqg As DataTable
-    Dim hqc, hqd, hqe As DataTable     '조회 자료: 이전, 화면용 사본, 읽은 자료
-    Dim hqh As String                  '검색 조건절
-    Dim hpn As DateTime                '마지막 조회 시각
+    Dim 이전조회표, 화면조회표, 읽은조회표 As DataTable     '조회 자료: 이전, 화면용 사본, 읽은 자료
+    Dim 검색조건절 As String                  '검색 조건절
+    Dim 마지막조회시각 As DateTime                '마지막 조회 시각
     Dim hrk() As String
     Dim hrp As COrderMsn
 

@@ -65,8 +65,8 @@ Partial Public Class Desk서비스메신저
             ' The cached list row with the same seq gets the freshly read title, admin, bigo2,
             ' person and gubun. This keeps the list in step with the database without reloading
             ' it. Exit For stops at the first match.
-            For ax As Integer = 0 To hqd.Rows.Count - 1
-                Dim dr As DataRow = hqd.Rows(ax)
+            For ax As Integer = 0 To 화면조회표.Rows.Count - 1
+                Dim dr As DataRow = 화면조회표.Rows(ax)
                 If 선택번호 = dr("seq") Then
                     dr("title") = dt.Rows(0)("title")
                     dr("admin") = dt.Rows(0)("admin")
