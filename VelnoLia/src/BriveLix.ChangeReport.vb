@@ -7,7 +7,7 @@ Partial Public Class BriveLix
 	''' <summary>
 	''' Builds the printed comparison report. It queries the current year's rows, then the previous
 	''' year's, into one table. It sets up a frmPRINT grid and writes three-row blocks: the grand
-	''' total at row 0, an optional sum block, then one block per entry of addo. In each block, rows
+	''' total at row 0, an optional sum block, then one block per entry of 지점배열. In each block, rows
 	''' whose 지점 is in adcl are totalled in N2 and all others in N1. Every block, including the sum
 	''' block, also adds into n월합계 and n전월합계, which fill the grand total last.
 	''' </summary>
@@ -49,7 +49,7 @@ Partial Public Class BriveLix
 		Dim n월합계(,) As Decimal
 		
 		PBar1.Maximum = 3
-		adcp = 0
+		진행단계 = 0
 		
 		If rd증감현황_닛세이.Checked Then
 			작업제목표시("")
@@ -71,7 +71,7 @@ Partial Public Class BriveLix
 			myFp증감_Sheet1.Columns.Get(10).Label = ""
 		End If
 		
-		adcp = 1
+		진행단계 = 1
 		
 		' Keys for the year test: the 2-character prefix of 년월일 is compared with YY for the
 		' current year (adcv) and with YY전 for adcv - 1.
@@ -121,10 +121,10 @@ Partial Public Class BriveLix
 		
 		' The new print form is added to config.al독립폼 before it is filled, so an early exit after
 		' this point would leave it registered.
-		addq = New frmPRINT
-		config.al독립폼.Add(New Object() {addq, ""})
+		인쇄창 = New frmPRINT
+		config.al독립폼.Add(New Object() {인쇄창, ""})
 		
-		With addq
+		With 인쇄창
 			
 			' spFIELD has one row per grid column and three entries per row: caption, number
 			' format (config.xxPICGUM) and alignment. Entry 0 is the text item column.
@@ -162,13 +162,13 @@ Partial Public Class BriveLix
 		
 		' The year captions below are written after this property copy, so they are the last
 		' values set on those header cells.
-		fpUTIL.fp속성복사(addq.fpS, Me.myFp증감_Sheet1, False)
+		fpUTIL.fp속성복사(인쇄창.fpS, Me.myFp증감_Sheet1, False)
 		
-		addq.SubTitle = New String() {YEAR4(adct) & "년 "}
+		인쇄창.SubTitle = New String() {YEAR4(adct) & "년 "}
 		
 		' The grid is emptied and then built only by appending blocks of three rows. Row 0 is
 		' therefore always the grand-total block, even though its figures are written last.
-		addq.fpS.RowCount = 0
+		인쇄창.fpS.RowCount = 0
 		
 		N1 = New Decimal(3, 2) {}
 		N2 = New Decimal(3, 2) {}
@@ -181,41 +181,41 @@ Partial Public Class BriveLix
 		cn.Open()
 		Try
 		
-		addq.fpS.ColumnHeader.Cells.Get(0, 2).Text = adcv & "년 "
-		addq.fpS.ColumnHeader.Cells.Get(0, 5).Text = (adcv - 1) & "년 "
+		인쇄창.fpS.ColumnHeader.Cells.Get(0, 2).Text = adcv & "년 "
+		인쇄창.fpS.ColumnHeader.Cells.Get(0, 5).Text = (adcv - 1) & "년 "
 		
-		With addq.fpS
+		With 인쇄창.fpS
 			.RowCount += 3
 			
 			' X is the first row of the block just appended. The block's rows are used as X
 			' (8-character match), X+1 (5-character match) and X+2 (2-character match).
-			X = addq.fpS.RowCount - 3
+			X = 인쇄창.fpS.RowCount - 3
 			
-			addq.fpS.Cells.Get(X, 0).RowSpan = 3
-			addq.fpS.Cells.Get(X, 0).Text = "총계"
-			addq.fpS.Cells.Get(X, 1).Text = "INPUT"
-			addq.fpS.Cells.Get(X + 1, 1).Text = "OUTPUT"
-			addq.fpS.Cells.Get(X + 2, 1).Text = "Σ"
+			인쇄창.fpS.Cells.Get(X, 0).RowSpan = 3
+			인쇄창.fpS.Cells.Get(X, 0).Text = "총계"
+			인쇄창.fpS.Cells.Get(X, 1).Text = "INPUT"
+			인쇄창.fpS.Cells.Get(X + 1, 1).Text = "OUTPUT"
+			인쇄창.fpS.Cells.Get(X + 2, 1).Text = "Σ"
 			
-			addq.fpS.Cells.Get(X, 0, X, 0).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+			인쇄창.fpS.Cells.Get(X, 0, X, 0).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
 			
-			addq.fpS.Cells.Get(X + 2, 0, X + 2, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+			인쇄창.fpS.Cells.Get(X + 2, 0, X + 2, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
 			
 		End With
 		
 		' The extra sum block appears only when rd증감현황_지점 is checked and rd지점 is not. Its totals
 		' come from the rows left by the RowFilter below.
 		If rd증감현황_지점.Checked = True And rd지점.Checked = False Then
-			With addq.fpS
+			With 인쇄창.fpS
 				
-				addq.fpS.RowCount += 3
-				X = addq.fpS.RowCount - 3
+				인쇄창.fpS.RowCount += 3
+				X = 인쇄창.fpS.RowCount - 3
 				
-				addq.fpS.Cells.Get(X, 0).RowSpan = 3
-				addq.fpS.Cells.Get(X, 0).Text = "합계"
-				addq.fpS.Cells.Get(X, 1).Text = "INPUT"
-				addq.fpS.Cells.Get(X + 1, 1).Text = "OUTPUT"
-				addq.fpS.Cells.Get(X + 2, 1).Text = "Σ"
+				인쇄창.fpS.Cells.Get(X, 0).RowSpan = 3
+				인쇄창.fpS.Cells.Get(X, 0).Text = "합계"
+				인쇄창.fpS.Cells.Get(X, 1).Text = "INPUT"
+				인쇄창.fpS.Cells.Get(X + 1, 1).Text = "OUTPUT"
+				인쇄창.fpS.Cells.Get(X + 2, 1).Text = "Σ"
 				
 				
 				dt.DefaultView.RowFilter = "지점<>''"
@@ -301,89 +301,89 @@ Partial Public Class BriveLix
 				' to 7 repeat this for the previous year, and 8 is current sum minus previous sum.
 				' Example: N1 = 100 and N2 = 50 now, against 90 and 40 before, gives 150, 130 and
 				' a difference of 20.
-				addq.fpS.Cells.Get(X, 2).Text = TRG(N1(1, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 3).Text = TRG(N2(1, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 4).Text = TRG(N1(1, 1) + N2(1, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 2).Text = TRG(N1(1, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 3).Text = TRG(N2(1, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 4).Text = TRG(N1(1, 1) + N2(1, 1), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X, 5).Text = TRG(N1(1, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 6).Text = TRG(N2(1, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 7).Text = TRG(N1(1, 2) + N2(1, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 5).Text = TRG(N1(1, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 6).Text = TRG(N2(1, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 7).Text = TRG(N1(1, 2) + N2(1, 2), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X, 8).Text = TRG(N1(1, 1) + N2(1, 1) - (N1(1, 2) + N2(1, 2)), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 8).Text = TRG(N1(1, 1) + N2(1, 1) - (N1(1, 2) + N2(1, 2)), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X + 1, 2).Text = TRG(N1(2, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 3).Text = TRG(N2(2, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 4).Text = TRG(N1(2, 1) + N2(2, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 2).Text = TRG(N1(2, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 3).Text = TRG(N2(2, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 4).Text = TRG(N1(2, 1) + N2(2, 1), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X + 1, 5).Text = TRG(N1(2, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 6).Text = TRG(N2(2, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 7).Text = TRG(N1(2, 2) + N2(2, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 8).Text = TRG((N1(2, 1) + N2(2, 1)) - (N1(2, 2) + N2(2, 2)), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 5).Text = TRG(N1(2, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 6).Text = TRG(N2(2, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 7).Text = TRG(N1(2, 2) + N2(2, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 8).Text = TRG((N1(2, 1) + N2(2, 1)) - (N1(2, 2) + N2(2, 2)), config.xxPICGUM, 0)
 				
 				' Change ratio as a percentage of the previous year, written only when that
 				' divisor is non-zero. Example: 120 now against 100 before gives (120 - 100) / 100
 				' × 100 = 20. The 8-character row (X) never gets ratio columns.
 				If Not N1(2, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 1, 9).Text = TRA((((N1(2, 1) - N1(2, 2)) / N1(2, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 1, 9).Text = TRA((((N1(2, 1) - N1(2, 2)) / N1(2, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				
 				If Not N2(2, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 1, 10).Text = TRA((((N2(2, 1) - N2(2, 2)) / N2(2, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 1, 10).Text = TRA((((N2(2, 1) - N2(2, 2)) / N2(2, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				
 				' Column 11 divides column 8 by column 7, parsing back the text TRG just wrote, so
 				' it depends on the formatting. Example: a difference of 30 over a previous total
 				' of 150 gives 20. If column 7 reads as zero, the cell stays blank.
-				If Not drVAL(addq.fpS.Cells.Get(X + 1, 7).Text, True) = 0 Then
-					addq.fpS.Cells.Get(X + 1, 11).Text = TRA((drVAL(addq.fpS.Cells.Get(X + 1, 8).Text, True) / drVAL(addq.fpS.Cells.Get(X + 1, 7).Text, True)) * 100, "△", "▲", -1, -1)
+				If Not drVAL(인쇄창.fpS.Cells.Get(X + 1, 7).Text, True) = 0 Then
+					인쇄창.fpS.Cells.Get(X + 1, 11).Text = TRA((drVAL(인쇄창.fpS.Cells.Get(X + 1, 8).Text, True) / drVAL(인쇄창.fpS.Cells.Get(X + 1, 7).Text, True)) * 100, "△", "▲", -1, -1)
 				End If
 				
-				addq.fpS.Cells.Get(X + 2, 2).Text = TRG(N1(3, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 3).Text = TRG(N2(3, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 4).Text = TRG(N1(3, 1) + N2(3, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 2).Text = TRG(N1(3, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 3).Text = TRG(N2(3, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 4).Text = TRG(N1(3, 1) + N2(3, 1), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X + 2, 5).Text = TRG(N1(3, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 6).Text = TRG(N2(3, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 7).Text = TRG(N1(3, 2) + N2(3, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 8).Text = TRG((N1(3, 1) + N2(3, 1)) - (N1(3, 2) + N2(3, 2)), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 5).Text = TRG(N1(3, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 6).Text = TRG(N2(3, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 7).Text = TRG(N1(3, 2) + N2(3, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 8).Text = TRG((N1(3, 1) + N2(3, 1)) - (N1(3, 2) + N2(3, 2)), config.xxPICGUM, 0)
 				If Not N1(3, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 2, 9).Text = TRA((((N1(3, 1) - N1(3, 2)) / N1(3, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 2, 9).Text = TRA((((N1(3, 1) - N1(3, 2)) / N1(3, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				If Not N2(3, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 2, 10).Text = TRA((((N2(3, 1) - N2(3, 2)) / N2(3, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 2, 10).Text = TRA((((N2(3, 1) - N2(3, 2)) / N2(3, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				
-				If Not drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True) = 0 Then
-					addq.fpS.Cells.Get(X + 2, 11).Text = TRA((drVAL(addq.fpS.Cells.Get(X + 2, 8).Text, True) / drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True)) * 100, "△", "▲", -1, -1)
+				If Not drVAL(인쇄창.fpS.Cells.Get(X + 2, 7).Text, True) = 0 Then
+					인쇄창.fpS.Cells.Get(X + 2, 11).Text = TRA((drVAL(인쇄창.fpS.Cells.Get(X + 2, 8).Text, True) / drVAL(인쇄창.fpS.Cells.Get(X + 2, 7).Text, True)) * 100, "△", "▲", -1, -1)
 				End If
-				addq.fpS.Cells.Get(X, 0, X, 0).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+				인쇄창.fpS.Cells.Get(X, 0, X, 0).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
 				
-				addq.fpS.Cells.Get(X + 2, 0, X + 2, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+				인쇄창.fpS.Cells.Get(X + 2, 0, X + 2, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
 				
 				
 			End With
 		End If
 		
 		
-		' One block per element of addo, in order. j runs from 1, so elements are read at j - 1.
-		' An empty addo adds no group blocks. In code-group mode, addp must be at least as long as
-		' addo.
-		For j = 1 To addo.Length
+		' One block per element of 지점배열, in order. j runs from 1, so elements are read at j - 1.
+		' An empty 지점배열 adds no group blocks. In code-group mode, addp must be at least as long as
+		' 지점배열.
+		For j = 1 To 지점배열.Length
 			
-			With addq.fpS
+			With 인쇄창.fpS
 				
 				.RowCount += 3
-				X = addq.fpS.RowCount - 3
-				addq.fpS.Cells.Get(X, 0).RowSpan = 3
+				X = 인쇄창.fpS.RowCount - 3
+				인쇄창.fpS.Cells.Get(X, 0).RowSpan = 3
 				
 				If rd증감현황_지점.Checked = True Then
-					n지점 = addo(j - 1)
+					n지점 = 지점배열(j - 1)
 					' In branch mode, the block label is read from the database and the view is
 					' narrowed to rows whose 지점 equals that number.
-					addq.fpS.Cells.Get(X, 0).Text = DBUtil.GuraeReadFast(cn, "지점", n지점, False, False)
+					인쇄창.fpS.Cells.Get(X, 0).Text = DBUtil.GuraeReadFast(cn, "지점", n지점, False, False)
 					dt.DefaultView.RowFilter = "지점=" & n지점
 				Else
-					addq.fpS.Cells.Get(X, 0).Text = addp(j - 1)
+					인쇄창.fpS.Cells.Get(X, 0).Text = addp(j - 1)
 					
 					' A blank addp entry gets a different filter expression from a non-blank one,
 					' so blank codes have their own rule for matching 코드Ｂ.
@@ -394,9 +394,9 @@ Partial Public Class BriveLix
 					End If
 				End If
 				
-				addq.fpS.Cells.Get(X, 1).Text = "INPUT"
-				addq.fpS.Cells.Get(X + 1, 1).Text = "OUTPUT"
-				addq.fpS.Cells.Get(X + 2, 1).Text = "Σ"
+				인쇄창.fpS.Cells.Get(X, 1).Text = "INPUT"
+				인쇄창.fpS.Cells.Get(X + 1, 1).Text = "OUTPUT"
+				인쇄창.fpS.Cells.Get(X + 2, 1).Text = "Σ"
 				
 				' N1 and N2 are cleared for each block so that it shows only its own group. n월합계
 				' and n전월합계 are left untouched so that they keep adding across groups.
@@ -486,64 +486,64 @@ Partial Public Class BriveLix
 				' Written the same way as the sum block. Columns 2 to 8 hold the per-year figures
 				' and the difference, and columns 9 to 11 hold the ratios for the month and year
 				' rows.
-				addq.fpS.Cells.Get(X, 2).Text = TRG(N1(1, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 3).Text = TRG(N2(1, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 4).Text = TRG(N1(1, 1) + N2(1, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 2).Text = TRG(N1(1, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 3).Text = TRG(N2(1, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 4).Text = TRG(N1(1, 1) + N2(1, 1), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X, 5).Text = TRG(N1(1, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 6).Text = TRG(N2(1, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X, 7).Text = TRG(N1(1, 2) + N2(1, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 5).Text = TRG(N1(1, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 6).Text = TRG(N2(1, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 7).Text = TRG(N1(1, 2) + N2(1, 2), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X, 8).Text = TRG((N1(1, 1) + N2(1, 1)) - (N1(1, 2) + N2(1, 2)), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X, 8).Text = TRG((N1(1, 1) + N2(1, 1)) - (N1(1, 2) + N2(1, 2)), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X + 1, 2).Text = TRG(N1(2, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 3).Text = TRG(N2(2, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 4).Text = TRG(N1(2, 1) + N2(2, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 2).Text = TRG(N1(2, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 3).Text = TRG(N2(2, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 4).Text = TRG(N1(2, 1) + N2(2, 1), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X + 1, 5).Text = TRG(N1(2, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 6).Text = TRG(N2(2, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 7).Text = TRG(N1(2, 2) + N2(2, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 1, 8).Text = TRG((N1(2, 1) + N2(2, 1)) - (N1(2, 2) + N2(2, 2)), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 5).Text = TRG(N1(2, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 6).Text = TRG(N2(2, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 7).Text = TRG(N1(2, 2) + N2(2, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 1, 8).Text = TRG((N1(2, 1) + N2(2, 1)) - (N1(2, 2) + N2(2, 2)), config.xxPICGUM, 0)
 				
 				
 				' Each ratio is skipped when its previous-year divisor is zero, so a group with no
 				' prior-year rows shows blanks there instead of a division error.
 				If Not N1(2, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 1, 9).Text = TRA((((N1(2, 1) - N1(2, 2)) / N1(2, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 1, 9).Text = TRA((((N1(2, 1) - N1(2, 2)) / N1(2, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				
 				If Not N2(2, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 1, 10).Text = TRA((((N2(2, 1) - N2(2, 2)) / N2(2, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 1, 10).Text = TRA((((N2(2, 1) - N2(2, 2)) / N2(2, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				
-				If Not drVAL(addq.fpS.Cells.Get(X + 1, 7).Text, True) = 0 Then
-					addq.fpS.Cells.Get(X + 1, 11).Text = TRA((drVAL(addq.fpS.Cells.Get(X + 1, 8).Text, True) / drVAL(addq.fpS.Cells.Get(X + 1, 7).Text, True)) * 100, "△", "▲", -1, -1)
+				If Not drVAL(인쇄창.fpS.Cells.Get(X + 1, 7).Text, True) = 0 Then
+					인쇄창.fpS.Cells.Get(X + 1, 11).Text = TRA((drVAL(인쇄창.fpS.Cells.Get(X + 1, 8).Text, True) / drVAL(인쇄창.fpS.Cells.Get(X + 1, 7).Text, True)) * 100, "△", "▲", -1, -1)
 				End If
 				
-				addq.fpS.Cells.Get(X + 2, 2).Text = TRG(N1(3, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 3).Text = TRG(N2(3, 1), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 4).Text = TRG(N1(3, 1) + N2(3, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 2).Text = TRG(N1(3, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 3).Text = TRG(N2(3, 1), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 4).Text = TRG(N1(3, 1) + N2(3, 1), config.xxPICGUM, 0)
 				
-				addq.fpS.Cells.Get(X + 2, 5).Text = TRG(N1(3, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 6).Text = TRG(N2(3, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 7).Text = TRG(N1(3, 2) + N2(3, 2), config.xxPICGUM, 0)
-				addq.fpS.Cells.Get(X + 2, 8).Text = TRG((N1(3, 1) + N2(3, 1)) - (N1(3, 2) + N2(3, 2)), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 5).Text = TRG(N1(3, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 6).Text = TRG(N2(3, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 7).Text = TRG(N1(3, 2) + N2(3, 2), config.xxPICGUM, 0)
+				인쇄창.fpS.Cells.Get(X + 2, 8).Text = TRG((N1(3, 1) + N2(3, 1)) - (N1(3, 2) + N2(3, 2)), config.xxPICGUM, 0)
 				If Not N1(3, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 2, 9).Text = TRA((((N1(3, 1) - N1(3, 2)) / N1(3, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 2, 9).Text = TRA((((N1(3, 1) - N1(3, 2)) / N1(3, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				If Not N2(3, 2) = 0 Then
-					addq.fpS.Cells.Get(X + 2, 10).Text = TRA((((N2(3, 1) - N2(3, 2)) / N2(3, 2)) * 100), "△", "▲", -1, -1)
+					인쇄창.fpS.Cells.Get(X + 2, 10).Text = TRA((((N2(3, 1) - N2(3, 2)) / N2(3, 2)) * 100), "△", "▲", -1, -1)
 				End If
 				
-				If Not drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True) = 0 Then
-					addq.fpS.Cells.Get(X + 2, 11).Text = TRA((drVAL(addq.fpS.Cells.Get(X + 2, 8).Text, True) / drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True)) * 100, "△", "▲", -1, -1)
+				If Not drVAL(인쇄창.fpS.Cells.Get(X + 2, 7).Text, True) = 0 Then
+					인쇄창.fpS.Cells.Get(X + 2, 11).Text = TRA((drVAL(인쇄창.fpS.Cells.Get(X + 2, 8).Text, True) / drVAL(인쇄창.fpS.Cells.Get(X + 2, 7).Text, True)) * 100, "△", "▲", -1, -1)
 				End If
 				
 				' A bottom border under the label cell and under the block's last row separates
 				' this block from the next one.
-				addq.fpS.Cells.Get(X, 0, X, 0).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+				인쇄창.fpS.Cells.Get(X, 0, X, 0).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
 				
-				addq.fpS.Cells.Get(X + 2, 0, X + 2, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
+				인쇄창.fpS.Cells.Get(X + 2, 0, X + 2, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, Nothing, Nothing, util_Farpoint.BottomBorder)
 				
 			End With
 			
@@ -555,60 +555,60 @@ Partial Public Class BriveLix
 		
 		' Same layout as the other blocks. n월합계 takes N1's columns and n전월합계 takes N2's, with
 		' columns 4 and 7 as their sums and column 8 as the difference between years.
-		addq.fpS.Cells.Get(X, 2).Text = TRG(n월합계(1, 1), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X, 3).Text = TRG(n전월합계(1, 1), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X, 4).Text = TRG(n월합계(1, 1) + n전월합계(1, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X, 2).Text = TRG(n월합계(1, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X, 3).Text = TRG(n전월합계(1, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X, 4).Text = TRG(n월합계(1, 1) + n전월합계(1, 1), config.xxPICGUM, 0)
 		
-		addq.fpS.Cells.Get(X, 5).Text = TRG(n월합계(1, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X, 6).Text = TRG(n전월합계(1, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X, 7).Text = TRG(n월합계(1, 2) + n전월합계(1, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X, 5).Text = TRG(n월합계(1, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X, 6).Text = TRG(n전월합계(1, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X, 7).Text = TRG(n월합계(1, 2) + n전월합계(1, 2), config.xxPICGUM, 0)
 		
-		addq.fpS.Cells.Get(X, 8).Text = TRG((n월합계(1, 1) + n전월합계(1, 1)) - (n월합계(1, 2) + n전월합계(1, 2)), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X, 8).Text = TRG((n월합계(1, 1) + n전월합계(1, 1)) - (n월합계(1, 2) + n전월합계(1, 2)), config.xxPICGUM, 0)
 		
-		addq.fpS.Cells.Get(X + 1, 2).Text = TRG(n월합계(2, 1), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 1, 3).Text = TRG(n전월합계(2, 1), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 1, 4).Text = TRG(n월합계(2, 1) + n전월합계(2, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 1, 2).Text = TRG(n월합계(2, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 1, 3).Text = TRG(n전월합계(2, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 1, 4).Text = TRG(n월합계(2, 1) + n전월합계(2, 1), config.xxPICGUM, 0)
 		
-		addq.fpS.Cells.Get(X + 1, 5).Text = TRG(n월합계(2, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 1, 6).Text = TRG(n전월합계(2, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 1, 7).Text = TRG(n월합계(2, 2) + n전월합계(2, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 1, 8).Text = TRG((n월합계(2, 1) + n전월합계(2, 1)) - (n월합계(2, 2) + n전월합계(2, 2)), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 1, 5).Text = TRG(n월합계(2, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 1, 6).Text = TRG(n전월합계(2, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 1, 7).Text = TRG(n월합계(2, 2) + n전월합계(2, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 1, 8).Text = TRG((n월합계(2, 1) + n전월합계(2, 1)) - (n월합계(2, 2) + n전월합계(2, 2)), config.xxPICGUM, 0)
 		
 		
 		' The month-row ratios here are formatted through TRG with the two triangle marks, while
 		' the year row below uses TRA with extra arguments, so the two rows may format
 		' differently.
 		If Not n월합계(2, 2) = 0 Then
-			addq.fpS.Cells.Get(X + 1, 9).Text = TRG((((n월합계(2, 1) - n월합계(2, 2)) / n월합계(2, 2)) * 100), "△", "▲")
+			인쇄창.fpS.Cells.Get(X + 1, 9).Text = TRG((((n월합계(2, 1) - n월합계(2, 2)) / n월합계(2, 2)) * 100), "△", "▲")
 		End If
 		
 		If Not n전월합계(2, 2) = 0 Then
-			addq.fpS.Cells.Get(X + 1, 10).Text = TRG((((n전월합계(2, 1) - n전월합계(2, 2)) / n전월합계(2, 2)) * 100), "△", "▲")
+			인쇄창.fpS.Cells.Get(X + 1, 10).Text = TRG((((n전월합계(2, 1) - n전월합계(2, 2)) / n전월합계(2, 2)) * 100), "△", "▲")
 		End If
 		
-		If Not drVAL(addq.fpS.Cells.Get(X + 1, 7).Text, True) = 0 Then
-			addq.fpS.Cells.Get(X + 1, 11).Text = TRG((drVAL(addq.fpS.Cells.Get(X + 1, 8).Text, True) / drVAL(addq.fpS.Cells.Get(X + 1, 7).Text, True)) * 100, "△", "▲")
+		If Not drVAL(인쇄창.fpS.Cells.Get(X + 1, 7).Text, True) = 0 Then
+			인쇄창.fpS.Cells.Get(X + 1, 11).Text = TRG((drVAL(인쇄창.fpS.Cells.Get(X + 1, 8).Text, True) / drVAL(인쇄창.fpS.Cells.Get(X + 1, 7).Text, True)) * 100, "△", "▲")
 		End If
 		
-		addq.fpS.Cells.Get(X + 2, 2).Text = TRG(n월합계(3, 1), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 2, 3).Text = TRG(n전월합계(3, 1), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 2, 4).Text = TRG(n월합계(3, 1) + n전월합계(3, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 2, 2).Text = TRG(n월합계(3, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 2, 3).Text = TRG(n전월합계(3, 1), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 2, 4).Text = TRG(n월합계(3, 1) + n전월합계(3, 1), config.xxPICGUM, 0)
 		
-		addq.fpS.Cells.Get(X + 2, 5).Text = TRG(n월합계(3, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 2, 6).Text = TRG(n전월합계(3, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 2, 7).Text = TRG(n월합계(3, 2) + n전월합계(3, 2), config.xxPICGUM, 0)
-		addq.fpS.Cells.Get(X + 2, 8).Text = TRG((n월합계(3, 1) + n전월합계(3, 1)) - (n월합계(3, 2) + n전월합계(3, 2)), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 2, 5).Text = TRG(n월합계(3, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 2, 6).Text = TRG(n전월합계(3, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 2, 7).Text = TRG(n월합계(3, 2) + n전월합계(3, 2), config.xxPICGUM, 0)
+		인쇄창.fpS.Cells.Get(X + 2, 8).Text = TRG((n월합계(3, 1) + n전월합계(3, 1)) - (n월합계(3, 2) + n전월합계(3, 2)), config.xxPICGUM, 0)
 		If Not n월합계(3, 2) = 0 Then
-			addq.fpS.Cells.Get(X + 2, 9).Text = TRA((((n월합계(3, 1) - n월합계(3, 2)) / n월합계(3, 2)) * 100), "△", "▲", -1, -1)
+			인쇄창.fpS.Cells.Get(X + 2, 9).Text = TRA((((n월합계(3, 1) - n월합계(3, 2)) / n월합계(3, 2)) * 100), "△", "▲", -1, -1)
 		End If
 		If Not n전월합계(3, 2) = 0 Then
-			addq.fpS.Cells.Get(X + 2, 10).Text = TRA((((n전월합계(3, 1) - n전월합계(3, 2)) / n전월합계(3, 2)) * 100), "△", "▲", -1, -1)
+			인쇄창.fpS.Cells.Get(X + 2, 10).Text = TRA((((n전월합계(3, 1) - n전월합계(3, 2)) / n전월합계(3, 2)) * 100), "△", "▲", -1, -1)
 		End If
 		
 		' As in the other blocks, column 11 parses the written cells back. It stays empty when the
 		' previous-year total in column 7 is zero.
-		If Not drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True) = 0 Then
-			addq.fpS.Cells.Get(X + 2, 11).Text = TRA((drVAL(addq.fpS.Cells.Get(X + 2, 8).Text, True) / drVAL(addq.fpS.Cells.Get(X + 2, 7).Text, True)) * 100, "△", "▲", -1, -1)
+		If Not drVAL(인쇄창.fpS.Cells.Get(X + 2, 7).Text, True) = 0 Then
+			인쇄창.fpS.Cells.Get(X + 2, 11).Text = TRA((drVAL(인쇄창.fpS.Cells.Get(X + 2, 8).Text, True) / drVAL(인쇄창.fpS.Cells.Get(X + 2, 7).Text, True)) * 100, "△", "▲", -1, -1)
 		End If
 		Finally
 		cn.Close()

@@ -7,13 +7,13 @@ Partial Public Class BriveLix
     ''' Builds the report in one pass: query the rows, collect the distinct 제조번호 values, split them
     ''' into two lists by filter, and build three row lists for the sheet (sc1 order lines, sc2
     ''' per-row category lines, sc3 per-number totals). It then fills a new frmPRINT sheet and
-    ''' appends six summary rows. adcp is set to 0, 1 and 2 as each stage is reached, and adcq is
+    ''' appends six summary rows. 진행단계 is set to 0, 1 and 2 as each stage is reached, and adcq is
     ''' set only at the very end.
     ''' </summary>
     Private Sub F제조번호현황()
         PBar1.Maximum = 3
 
-        adcp = 0
+        진행단계 = 0
         Dim 납기 As String, i As String, j As String
         Dim sSQL As String
         Dim da As OleDb.OleDbDataAdapter
@@ -27,13 +27,13 @@ Partial Public Class BriveLix
         Dim lng차종품합계, lng예비품합계, lng별도품합계, lng합재품합계, lng신제품합계 As Decimal
         Dim i_out As Integer
 
-        ' i_out is -1 in head-office mode. Otherwise it is the position of addo(0) in OUTARR,
-        ' which is also -1 when addo(0) is absent. It is used as the filter value at 88 and 138,
+        ' i_out is -1 in head-office mode. Otherwise it is the position of 지점배열(0) in OUTARR,
+        ' which is also -1 when 지점배열(0) is absent. It is used as the filter value at 88 and 138,
         ' so both modes can end up filtering on -1.
         If rd본사.Checked Then
             i_out = -1
         Else
-            i_out = Array.IndexOf(OUTARR, addo(0))
+            i_out = Array.IndexOf(OUTARR, 지점배열(0))
         End If
 
         da = New OleDbDataAdapter("", conn)
@@ -58,7 +58,7 @@ Partial Public Class BriveLix
         dt = New DataTable
         da.Fill(dt)
         ' With no rows, the cursor is restored, 자료없음진행해제(False) is called and a message is shown
-        ' before leaving. adcp stays 0, adcq is not set, and no form is created.
+        ' before leaving. 진행단계 stays 0, adcq is not set, and no form is created.
         If dt.Rows.Count = 0 Then
             Me.Cursor = Cursors.Arrow
             자료없음진행해제(False)
@@ -66,7 +66,7 @@ Partial Public Class BriveLix
             Exit Sub
         End If
 
-        adcp = 1
+        진행단계 = 1
 
         ' adcm collects each distinct 제조번호 once, because ArrayList.IndexOf compares with Equals.
         ' Sort then orders them with the default comparer, which throws if the values are of
@@ -98,7 +98,7 @@ Partial Public Class BriveLix
             If rd본사.Checked Then
                 dt.DefaultView.RowFilter = "관리부서 = " & adcm(i_sub) & " and 구분<>59"
             Else
-                dt.DefaultView.RowFilter = "관리부서 = " & adcm(i_sub) & " and 수주번호=" & addo(0)
+                dt.DefaultView.RowFilter = "관리부서 = " & adcm(i_sub) & " and 수주번호=" & 지점배열(0)
             End If
             If dt.DefaultView.Count > 0 Then
                 sn1.Add(adcm(i_sub))
@@ -110,7 +110,7 @@ Partial Public Class BriveLix
             End If
         Next
 
-        adcp = 2
+        진행단계 = 2
 
         ' The counters and labels are reset for each sn1 entry so that nothing carries over from
         ' the previous number. Rows are read in 제조번호, 구분 order, which decides which row supplies
@@ -245,10 +245,10 @@ Partial Public Class BriveLix
 
 
         ' The new form is recorded in al독립폼 with an empty second element before it is configured.
-        addq = New frmPRINT
+        인쇄창 = New frmPRINT
 
-        al독립폼.Add(New Object() {addq, ""})
-        With addq
+        al독립폼.Add(New Object() {인쇄창, ""})
+        With 인쇄창
             ' There are 13 header entries, matching sheet columns 0 to 12 as written below. Column
             ' 0 holds the row number, columns 1 to 4 hold sc1, columns 5 to 8 hold sc2 and columns
             ' 9 to 12 hold sc3.
@@ -273,24 +273,24 @@ Partial Public Class BriveLix
             .c환경폰트디폴트 = ""
 
         End With
-        addq.is차트지원 = False
+        인쇄창.is차트지원 = False
         ' Every column is centered first, and the per-column right and left settings that follow
         ' then override it. Moving the range setting after them would undo those overrides.
-        addq.fpS.Columns(0, addq.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Columns(4, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        addq.fpS.Columns(8, 8).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        addq.fpS.Columns(12, 12).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        addq.fpS.Columns(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(11).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(0, 인쇄창.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Columns(4, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        인쇄창.fpS.Columns(8, 8).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        인쇄창.fpS.Columns(12, 12).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        인쇄창.fpS.Columns(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(11).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         ' A text cell type is applied to all columns, so every value is shown exactly as the text
         ' written into it.
-        addq.fpS.Columns(0, addq.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType()
-        fp속성복사(addq.fpS, myFp구매_Sheet1, False)
+        인쇄창.fpS.Columns(0, 인쇄창.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType()
+        fp속성복사(인쇄창.fpS, myFp구매_Sheet1, False)
 
-        addq.SubTitle = {JIG_NAME_PR(addn, addo), YEAR4(adct) & "년"}
+        인쇄창.SubTitle = {JIG_NAME_PR(addn, 지점배열), YEAR4(adct) & "년"}
         ' The row count is the longest of the three lists. For example, sc1 with 4 lines, sc2 with
         ' 7 and sc3 with 2 gives 7 rows, and the shorter lists leave blank cells below their last
         ' line.
@@ -300,122 +300,122 @@ Partial Public Class BriveLix
         ' Only sc1 is sorted, just before output. sc2 and sc3 keep the order in which they were
         ' built.
         sc1.Sort()
-        addq.fpS.RowCount = lng라인
+        인쇄창.fpS.RowCount = lng라인
 
-        For i_sub = 0 To addq.fpS.RowCount - 1
+        For i_sub = 0 To 인쇄창.fpS.RowCount - 1
             ' Row numbers are 1-based, from 1 to the row count.
-            addq.fpS.Cells(i_sub, 0).Text = i_sub + 1
+            인쇄창.fpS.Cells(i_sub, 0).Text = i_sub + 1
             If sc1.Count - 1 >= i_sub Then
                 For i_dae = 0 To 3
-                    addq.fpS.Cells(i_sub, i_dae + 1).Text = drSPLIT(sc1(i_sub), "|", 5, 1000)(i_dae + 1)
+                    인쇄창.fpS.Cells(i_sub, i_dae + 1).Text = drSPLIT(sc1(i_sub), "|", 5, 1000)(i_dae + 1)
                 Next
             End If
             If sc2.Count - 1 >= i_sub Then
                 For i_dae = 0 To 3
-                    addq.fpS.Cells(i_sub, i_dae + 5).Text = sc2(i_sub)(i_dae)
+                    인쇄창.fpS.Cells(i_sub, i_dae + 5).Text = sc2(i_sub)(i_dae)
                 Next
             End If
             If sc3.Count - 1 >= i_sub Then
                 For i_dae = 0 To 3
-                    addq.fpS.Cells(i_sub, i_dae + 9).Text = sc3(i_sub)(i_dae)
+                    인쇄창.fpS.Cells(i_sub, i_dae + 9).Text = sc3(i_sub)(i_dae)
                 Next
             End If
         Next
         ' Six summary rows are appended after the data, and this first one gets a top border to
         ' separate it. Column 4 holds the sc1 totals, column 8 the sums from the sc2 loop and
         ' column 12 the sums from the sc3 loop.
-        addq.fpS.RowCount += 1
-        g = addq.fpS.RowCount - 1
-        addq.fpS.Cells(g, 0, g, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
-        addq.fpS.Cells(g, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.RowCount += 1
+        g = 인쇄창.fpS.RowCount - 1
+        인쇄창.fpS.Cells(g, 0, g, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
+        인쇄창.fpS.Cells(g, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
-        addq.fpS.Cells(g, 1).Text = "신　　규"
-        addq.fpS.Cells(g, 2).Text = "계"
-        addq.fpS.Cells(g, 4).Text = TRG(lng총계1, xxPICGUM, "")
-        addq.fpS.Cells(g, 5).Text = "생　산"
-        addq.fpS.Cells(g, 6).Text = "양　품"
-        addq.fpS.Cells(g, 8).Text = TRG(lng합계관리, xxPICGUM, "")
-        addq.fpS.Cells(g, 9).Text = "신제품계"
-        addq.fpS.Cells(g, 11).Text = "자체품계"
-        addq.fpS.Cells(g, 12).Text = TRG(lng차종품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 1).Text = "신　　규"
+        인쇄창.fpS.Cells(g, 2).Text = "계"
+        인쇄창.fpS.Cells(g, 4).Text = TRG(lng총계1, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 5).Text = "생　산"
+        인쇄창.fpS.Cells(g, 6).Text = "양　품"
+        인쇄창.fpS.Cells(g, 8).Text = TRG(lng합계관리, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 9).Text = "신제품계"
+        인쇄창.fpS.Cells(g, 11).Text = "자체품계"
+        인쇄창.fpS.Cells(g, 12).Text = TRG(lng차종품합계, xxPICGUM, "")
 
         ' Each further summary row is added by growing RowCount by one and recomputing g as the
         ' new last index.
-        addq.fpS.RowCount += 1
-        g = addq.fpS.RowCount - 1
+        인쇄창.fpS.RowCount += 1
+        g = 인쇄창.fpS.RowCount - 1
 
-        addq.fpS.Cells(g, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
-        addq.fpS.Cells(g, 1).Text = "증　　량"
-        addq.fpS.Cells(g, 2).Text = "계"
-        addq.fpS.Cells(g, 4).Text = TRG(lng수량합계, xxPICGUM, "")
-        addq.fpS.Cells(g, 5).Text = "불　량"
-        addq.fpS.Cells(g, 6).Text = "수집고장"
-        addq.fpS.Cells(g, 8).Text = TRG(lng관리품합계, xxPICGUM, "")
-        addq.fpS.Cells(g, 9).Text = "예비품계"
-        addq.fpS.Cells(g, 11).Text = "수리품계"
-        addq.fpS.Cells(g, 12).Text = TRG(lng예비품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 1).Text = "증　　량"
+        인쇄창.fpS.Cells(g, 2).Text = "계"
+        인쇄창.fpS.Cells(g, 4).Text = TRG(lng수량합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 5).Text = "불　량"
+        인쇄창.fpS.Cells(g, 6).Text = "수집고장"
+        인쇄창.fpS.Cells(g, 8).Text = TRG(lng관리품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 9).Text = "예비품계"
+        인쇄창.fpS.Cells(g, 11).Text = "수리품계"
+        인쇄창.fpS.Cells(g, 12).Text = TRG(lng예비품합계, xxPICGUM, "")
 
-        addq.fpS.RowCount += 1
-        g = addq.fpS.RowCount - 1
+        인쇄창.fpS.RowCount += 1
+        g = 인쇄창.fpS.RowCount - 1
 
-        addq.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
-        addq.fpS.Cells(g, 5).Text = "라인손실"
-        addq.fpS.Cells(g, 6).Text = "직접불합"
-        addq.fpS.Cells(g, 8).Text = TRG(lng비매품합계, xxPICGUM, "")
-        addq.fpS.Cells(g, 9).Text = "차종품계"
-        addq.fpS.Cells(g, 11).Text = "비매품계"
-        addq.fpS.Cells(g, 12).Text = TRG(lng별도품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 5).Text = "라인손실"
+        인쇄창.fpS.Cells(g, 6).Text = "직접불합"
+        인쇄창.fpS.Cells(g, 8).Text = TRG(lng비매품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 9).Text = "차종품계"
+        인쇄창.fpS.Cells(g, 11).Text = "비매품계"
+        인쇄창.fpS.Cells(g, 12).Text = TRG(lng별도품합계, xxPICGUM, "")
 
-        addq.fpS.RowCount += 1
-        g = addq.fpS.RowCount - 1
+        인쇄창.fpS.RowCount += 1
+        g = 인쇄창.fpS.RowCount - 1
 
-        addq.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
-        addq.fpS.Cells(g, 5).Text = "고장수리"
-        addq.fpS.Cells(g, 6).Text = "수리손실"
-        addq.fpS.Cells(g, 8).Text = TRG(lng수리품합계, xxPICGUM, "")
-        addq.fpS.Cells(g, 9).Text = "합재품계"
-        addq.fpS.Cells(g, 11).Text = "별도품계"
-        addq.fpS.Cells(g, 12).Text = TRG(lng합재품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 5).Text = "고장수리"
+        인쇄창.fpS.Cells(g, 6).Text = "수리손실"
+        인쇄창.fpS.Cells(g, 8).Text = TRG(lng수리품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 9).Text = "합재품계"
+        인쇄창.fpS.Cells(g, 11).Text = "별도품계"
+        인쇄창.fpS.Cells(g, 12).Text = TRG(lng합재품합계, xxPICGUM, "")
 
-        addq.fpS.RowCount += 1
-        g = addq.fpS.RowCount - 1
+        인쇄창.fpS.RowCount += 1
+        g = 인쇄창.fpS.RowCount - 1
 
-        addq.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
-        addq.fpS.Cells(g, 5).Text = "기타손실"
-        addq.fpS.Cells(g, 6).Text = "이 체"
-        addq.fpS.Cells(g, 8).Text = TRG(lng자체품합계, xxPICGUM, "")
-        addq.fpS.Cells(g, 9).Text = "경인품계"
-        addq.fpS.Cells(g, 11).Text = "타공품계"
-        addq.fpS.Cells(g, 12).Text = TRG(lng신제품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 5).Text = "기타손실"
+        인쇄창.fpS.Cells(g, 6).Text = "이 체"
+        인쇄창.fpS.Cells(g, 8).Text = TRG(lng자체품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 9).Text = "경인품계"
+        인쇄창.fpS.Cells(g, 11).Text = "타공품계"
+        인쇄창.fpS.Cells(g, 12).Text = TRG(lng신제품합계, xxPICGUM, "")
 
-        addq.fpS.RowCount += 1
-        g = addq.fpS.RowCount - 1
+        인쇄창.fpS.RowCount += 1
+        g = 인쇄창.fpS.RowCount - 1
 
 
-        addq.fpS.Cells(g, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(g, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
         ' The grand-total row also gets a top border. For example, new 300 and increase 150 give
         ' 450 in column 4, while columns 8 and 12 each add their five category sums.
-        addq.fpS.Cells(g, 0, g, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
-        addq.fpS.Cells(g, 1).Text = "합    계 "
-        addq.fpS.Cells(g, 4).Text = TRG(lng총계1 + lng수량합계, xxPICGUM, "")
-        addq.fpS.Cells(g, 5).Text = "양(내고장)"
-        addq.fpS.Cells(g, 8).Text = TRG(lng합계관리 + lng관리품합계 + lng비매품합계 + lng수리품합계 + lng자체품합계, xxPICGUM, "")
-        addq.fpS.Cells(g, 9).Text = "양(물량)"
-        addq.fpS.Cells(g, 12).Text = TRG(lng차종품합계 + lng예비품합계 + lng별도품합계 + lng합재품합계 + lng신제품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 0, g, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, util_Farpoint.TopBorder, Nothing, Nothing)
+        인쇄창.fpS.Cells(g, 1).Text = "합    계 "
+        인쇄창.fpS.Cells(g, 4).Text = TRG(lng총계1 + lng수량합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 5).Text = "양(내고장)"
+        인쇄창.fpS.Cells(g, 8).Text = TRG(lng합계관리 + lng관리품합계 + lng비매품합계 + lng수리품합계 + lng자체품합계, xxPICGUM, "")
+        인쇄창.fpS.Cells(g, 9).Text = "양(물량)"
+        인쇄창.fpS.Cells(g, 12).Text = TRG(lng차종품합계 + lng예비품합계 + lng별도품합계 + lng합재품합계 + lng신제품합계, xxPICGUM, "")
 
         ' This flag is set only after a non-empty query has completed every stage above.
         adcq = True

@@ -7,7 +7,7 @@ Partial Public Class BriveLix
     ''' Builds the monthly production and change sheet in two passes over one query result. The
     ''' first pass groups rows by date and then by ITEMCODE_RMK1 and feeds only the lower three
     ''' total rows. The second pass groups by ITEMCODE_RMK1 alone and produces both the detail lines
-    ''' and the upper three total rows. The form fields adcm, addt and addq are overwritten on every
+    ''' and the upper three total rows. The form fields adcm, addt and 인쇄창 are overwritten on every
     ''' call. adcq is set only when the sheet has been filled.
     ''' </summary>
     Private Sub F월간생산실적() '월간생산실적/증감현황
@@ -19,8 +19,8 @@ Partial Public Class BriveLix
         ' and XX8 collect the first-pass totals. XX5, XX7, XX9 and XX10 collect the second-pass
         ' totals.
         Dim XX1, XX3, XX5, XX7, XX8, XX6, XX4, XX2, XX9, XX10 As Decimal
-        ' adcp is raised from 0 to 1 to 2 as the method reaches each stage.
-        adcp = 0
+        ' 진행단계 is raised from 0 to 1 to 2 as the method reaches each stage.
+        진행단계 = 0
         ' The connection is never opened here; OleDbDataAdapter.Fill opens a closed connection
         ' itself and closes it again afterwards.
         Dim XXCN As New OleDbConnection(ConnStr)
@@ -77,8 +77,8 @@ Partial Public Class BriveLix
         ADAPTER.SelectCommand.Parameters.AddWithValue("@WMONTH", CStr(util.drLEFT(adct, 5)))
         ADAPTER.SelectCommand.Parameters.AddWithValue("@WDATE", CStr(adct))
         If Not rd본사.Checked Then
-            ' The wildcards on both sides match any JIGNAME that contains addo(0) anywhere in it.
-            ADAPTER.SelectCommand.Parameters.AddWithValue("@JIGNAME", "%" & addo(0) & "%")
+            ' The wildcards on both sides match any JIGNAME that contains 지점배열(0) anywhere in it.
+            ADAPTER.SelectCommand.Parameters.AddWithValue("@JIGNAME", "%" & 지점배열(0) & "%")
         End If
         dt = New DataTable()
         ADAPTER.Fill(dt)
@@ -90,7 +90,7 @@ Partial Public Class BriveLix
             MsgBox("해당자료가 존재하지 않습니다", MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
         End If
-        adcp = 1 '진행메세지
+        진행단계 = 1 '진행메세지
         strGUBUN = "" : strREF = "" : strREF_ALL = ""
         ' arrl holds the detail lines for the left column, where the first row's jig code is not
         ' in adcl. arrs holds those for the right column. arrs_ALL holds the distinct dates.
@@ -183,7 +183,7 @@ Partial Public Class BriveLix
                 End If
             Next
         Next
-        adcp = 2 '진행메세지
+        진행단계 = 2 '진행메세지
         'ALL
         dt.DefaultView.RowFilter = "GUBUN LIKE '%" & adct & "%'"
         adcm = New System.Collections.ArrayList
@@ -250,11 +250,11 @@ Partial Public Class BriveLix
             End If
         Next
         '차대
-        addq = New frmPRINT
+        인쇄창 = New frmPRINT
         ' The new print form is registered in al독립폼, paired with an empty string.
-        al독립폼.Add(New Object() {addq, ""})
+        al독립폼.Add(New Object() {인쇄창, ""})
         ' spFIELD is a 9 by 3 grid of header-box labels; two of its rows carry config.xxPICGUM.
-        addq.spFIELD = New String(,) {{"인사", "", ""}, _
+        인쇄창.spFIELD = New String(,) {{"인사", "", ""}, _
                                       {"생산", "", ""}, _
                                       {"관리", "", ""}, _
                                       {"부장", "", ""}, _
@@ -265,48 +265,48 @@ Partial Public Class BriveLix
                                       {"", config.xxPICGUM, ""}}
         ' New String(-1, -1) {} is an empty two-dimensional array, so no extended header rows are
         ' passed.
-        addq.spEXTEND = New String(-1, -1) {}
-        addq.Text = "월간생산실적"
-        addq.Title = addq.Text
-        addq.c환경폭디폴트 = "10000"
-        addq.c환경폰트디폴트 = GridFont.D
-        addq.is차트지원 = False
+        인쇄창.spEXTEND = New String(-1, -1) {}
+        인쇄창.Text = "월간생산실적"
+        인쇄창.Title = 인쇄창.Text
+        인쇄창.c환경폭디폴트 = "10000"
+        인쇄창.c환경폰트디폴트 = GridFont.D
+        인쇄창.is차트지원 = False
         ' Alignment is set broad first and narrowed afterwards. All columns are centred, then
         ' quantity columns 4 and 8 are right-aligned, and text columns 1, 3, 5 and 7 are
         ' left-aligned. Reordering these lines would change the result.
-        addq.fpS.Columns(0, addq.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Columns(4, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        addq.fpS.Columns(8, 8).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-        addq.fpS.Columns(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-        addq.fpS.Columns(0, addq.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
-        fp속성복사(addq.fpS, myfp판매일보_Sheet1, False)
-        addq.SubTitle = New String() {JIG_NAME_PR(addn, addo), YEAR4(adct) & "년 월간 생산실적/증감현황"}
+        인쇄창.fpS.Columns(0, 인쇄창.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Columns(4, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        인쇄창.fpS.Columns(8, 8).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        인쇄창.fpS.Columns(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
+        인쇄창.fpS.Columns(0, 인쇄창.fpS.ColumnCount - 1).CellType = New FarPoint.Win.Spread.CellType.TextCellType
+        fp속성복사(인쇄창.fpS, myfp판매일보_Sheet1, False)
+        인쇄창.SubTitle = New String() {JIG_NAME_PR(addn, 지점배열), YEAR4(adct) & "년 월간 생산실적/증감현황"}
         ' The heading of the right-hand half switches on rd증감현황_모토바리오, whereas the progress
         ' heading above switches on rd증감현황_닛세이.
         If rd증감현황_모토바리오.Checked Then
-            addq.fpS.ColumnHeader.Cells(0, 5).Text = "모토바리오"
+            인쇄창.fpS.ColumnHeader.Cells(0, 5).Text = "모토바리오"
         Else
-            addq.fpS.ColumnHeader.Cells(0, 5).Text = "닛세이"
+            인쇄창.fpS.ColumnHeader.Cells(0, 5).Text = "닛세이"
         End If
         ' Both lists share one set of rows, so the row count is the longer of the two. With 7 left
         ' items and 4 right items, rows 4 to 6 have an empty right half.
-        addq.fpS.RowCount = IntIF(arrl.Count > arrs.Count, arrl.Count, arrs.Count)
+        인쇄창.fpS.RowCount = IntIF(arrl.Count > arrs.Count, arrl.Count, arrs.Count)
         Dim iR, i4 As Integer
-        For iR = 0 To addq.fpS.RowCount - 1
+        For iR = 0 To 인쇄창.fpS.RowCount - 1
             ' Column 0 holds a 1-based line number. Element k of a detail line goes to column k+1
             ' on the left and k+5 on the right.
-            addq.fpS.Cells(iR, 0).Text = iR + 1
+            인쇄창.fpS.Cells(iR, 0).Text = iR + 1
             If arrl.Count - 1 >= iR Then
                 For i4 = 0 To 3
-                    addq.fpS.Cells(iR, i4 + 1).Text = arrl(iR)(i4)
+                    인쇄창.fpS.Cells(iR, i4 + 1).Text = arrl(iR)(i4)
                 Next
             End If
             If arrs.Count - 1 >= iR Then
                 For i4 = 0 To 3
-                    addq.fpS.Cells(iR, i4 + 5).Text = arrs(iR)(i4)
+                    인쇄창.fpS.Cells(iR, i4 + 5).Text = arrs(iR)(i4)
                 Next
             End If
         Next iR
@@ -314,65 +314,65 @@ Partial Public Class BriveLix
         ' then XX9/XX10, then their sums. The last three come from the first pass, with XX8/XX6,
         ' then XX4/XX2, then their sums. Column 4 always holds non-jig totals and column 8 jig
         ' totals.
-        addq.fpS.RowCount += 1 : i4 = addq.fpS.RowCount - 1
+        인쇄창.fpS.RowCount += 1 : i4 = 인쇄창.fpS.RowCount - 1
         ' A top border separates the first total row from the detail lines. The same border is
         ' also drawn on each 합계 row and on the row that starts the first-pass block.
-        addq.fpS.Cells(i4, 0, i4, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-        addq.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 1).Text = "동일품목"
-        addq.fpS.Cells(i4, 2).Text = "정"
-        addq.fpS.Cells(i4, 4).Text = TRG(XX5, config.xxPICGUM, "")
-        addq.fpS.Cells(i4, 5).Text = "동일품목"
-        addq.fpS.Cells(i4, 6).Text = "후"
-        addq.fpS.Cells(i4, 8).Text = TRG(XX7, config.xxPICGUM, "")
-        addq.fpS.RowCount += 1 : i4 = addq.fpS.RowCount - 1
-        addq.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 1).Text = "타주물"
-        addq.fpS.Cells(i4, 2).Text = "정"
-        addq.fpS.Cells(i4, 4).Text = TRG(XX9, config.xxPICGUM, "")
-        addq.fpS.Cells(i4, 5).Text = "타주물"
-        addq.fpS.Cells(i4, 6).Text = "후"
-        addq.fpS.Cells(i4, 8).Text = TRG(XX10, config.xxPICGUM, "")
-        addq.fpS.RowCount += 1 : i4 = addq.fpS.RowCount - 1
-        addq.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 0, i4, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-        addq.fpS.Cells(i4, 1).Text = "합계"
+        인쇄창.fpS.Cells(i4, 0, i4, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+        인쇄창.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 1).Text = "동일품목"
+        인쇄창.fpS.Cells(i4, 2).Text = "정"
+        인쇄창.fpS.Cells(i4, 4).Text = TRG(XX5, config.xxPICGUM, "")
+        인쇄창.fpS.Cells(i4, 5).Text = "동일품목"
+        인쇄창.fpS.Cells(i4, 6).Text = "후"
+        인쇄창.fpS.Cells(i4, 8).Text = TRG(XX7, config.xxPICGUM, "")
+        인쇄창.fpS.RowCount += 1 : i4 = 인쇄창.fpS.RowCount - 1
+        인쇄창.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 1).Text = "타주물"
+        인쇄창.fpS.Cells(i4, 2).Text = "정"
+        인쇄창.fpS.Cells(i4, 4).Text = TRG(XX9, config.xxPICGUM, "")
+        인쇄창.fpS.Cells(i4, 5).Text = "타주물"
+        인쇄창.fpS.Cells(i4, 6).Text = "후"
+        인쇄창.fpS.Cells(i4, 8).Text = TRG(XX10, config.xxPICGUM, "")
+        인쇄창.fpS.RowCount += 1 : i4 = 인쇄창.fpS.RowCount - 1
+        인쇄창.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 0, i4, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+        인쇄창.fpS.Cells(i4, 1).Text = "합계"
         ' The left total is the sum of the two left values above it, XX5 and XX9; the right total
         ' is XX7 plus XX10.
-        addq.fpS.Cells(i4, 4).Text = TRG(XX5 + XX9, config.xxPICGUM, "")
-        addq.fpS.Cells(i4, 5).Text = "합계"
-        addq.fpS.Cells(i4, 8).Text = TRG(XX7 + XX10, config.xxPICGUM, "")
-        addq.fpS.RowCount += 1 : i4 = addq.fpS.RowCount - 1
-        addq.fpS.Cells(i4, 0, i4, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-        addq.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 1).Text = "동일품목"
-        addq.fpS.Cells(i4, 2).Text = "정"
-        addq.fpS.Cells(i4, 4).Text = TRG(XX8, config.xxPICGUM, "")
-        addq.fpS.Cells(i4, 5).Text = "동일품목"
-        addq.fpS.Cells(i4, 6).Text = "후"
-        addq.fpS.Cells(i4, 8).Text = TRG(XX6, config.xxPICGUM, "")
-        addq.fpS.RowCount += 1 : i4 = addq.fpS.RowCount - 1
-        addq.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 1).Text = "타주물"
-        addq.fpS.Cells(i4, 2).Text = "정"
-        addq.fpS.Cells(i4, 4).Text = TRG(XX4, config.xxPICGUM, "")
-        addq.fpS.Cells(i4, 5).Text = "타주물"
-        addq.fpS.Cells(i4, 6).Text = "후"
-        addq.fpS.Cells(i4, 8).Text = TRG(XX2, config.xxPICGUM, "")
-        addq.fpS.RowCount += 1 : i4 = addq.fpS.RowCount - 1
-        addq.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        addq.fpS.Cells(i4, 0, i4, addq.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
-        addq.fpS.Cells(i4, 1).Text = "합계"
+        인쇄창.fpS.Cells(i4, 4).Text = TRG(XX5 + XX9, config.xxPICGUM, "")
+        인쇄창.fpS.Cells(i4, 5).Text = "합계"
+        인쇄창.fpS.Cells(i4, 8).Text = TRG(XX7 + XX10, config.xxPICGUM, "")
+        인쇄창.fpS.RowCount += 1 : i4 = 인쇄창.fpS.RowCount - 1
+        인쇄창.fpS.Cells(i4, 0, i4, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+        인쇄창.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 1).Text = "동일품목"
+        인쇄창.fpS.Cells(i4, 2).Text = "정"
+        인쇄창.fpS.Cells(i4, 4).Text = TRG(XX8, config.xxPICGUM, "")
+        인쇄창.fpS.Cells(i4, 5).Text = "동일품목"
+        인쇄창.fpS.Cells(i4, 6).Text = "후"
+        인쇄창.fpS.Cells(i4, 8).Text = TRG(XX6, config.xxPICGUM, "")
+        인쇄창.fpS.RowCount += 1 : i4 = 인쇄창.fpS.RowCount - 1
+        인쇄창.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 1).Text = "타주물"
+        인쇄창.fpS.Cells(i4, 2).Text = "정"
+        인쇄창.fpS.Cells(i4, 4).Text = TRG(XX4, config.xxPICGUM, "")
+        인쇄창.fpS.Cells(i4, 5).Text = "타주물"
+        인쇄창.fpS.Cells(i4, 6).Text = "후"
+        인쇄창.fpS.Cells(i4, 8).Text = TRG(XX2, config.xxPICGUM, "")
+        인쇄창.fpS.RowCount += 1 : i4 = 인쇄창.fpS.RowCount - 1
+        인쇄창.fpS.Cells(i4, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        인쇄창.fpS.Cells(i4, 0, i4, 인쇄창.fpS.ColumnCount - 1).Border = New FarPoint.Win.ComplexBorder(Nothing, TopBorder, Nothing, Nothing)
+        인쇄창.fpS.Cells(i4, 1).Text = "합계"
         ' The left total here is XX8 plus XX4, and the right total is XX6 plus XX2.
-        addq.fpS.Cells(i4, 4).Text = TRG(XX8 + XX4, config.xxPICGUM, "")
-        addq.fpS.Cells(i4, 5).Text = "합계"
-        addq.fpS.Cells(i4, 8).Text = TRG(XX6 + XX2, config.xxPICGUM, "")
+        인쇄창.fpS.Cells(i4, 4).Text = TRG(XX8 + XX4, config.xxPICGUM, "")
+        인쇄창.fpS.Cells(i4, 5).Text = "합계"
+        인쇄창.fpS.Cells(i4, 8).Text = TRG(XX6 + XX2, config.xxPICGUM, "")
         ' adcq is only set once every row of the sheet has been written.
         adcq = True
     End Sub

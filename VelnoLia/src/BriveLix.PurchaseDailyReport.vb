@@ -9,9 +9,9 @@ Partial Public Class BriveLix
 
 	Private Sub F구매수금지출일보()
 
-		' PBar1 gets three steps. adcp goes from 0 to 1 only once data is found, and adcq is set
+		' PBar1 gets three steps. 진행단계 goes from 0 to 1 only once data is found, and adcq is set
 		' True only at the very end, so an early exit leaves adcq as it was.
-		PBar1.Maximum = 3 : adcp = 0
+		PBar1.Maximum = 3 : 진행단계 = 0
 
 		Dim conn As New OleDbConnection(ConnStr)
 		Dim da As OleDbDataAdapter
@@ -27,7 +27,7 @@ Partial Public Class BriveLix
 		If rd본사.Checked = True Then
 			outPos = -1
 		Else
-			outPos = Array.IndexOf(OUTARR, addo(0))
+			outPos = Array.IndexOf(OUTARR, 지점배열(0))
 		End If
 
 		conn.Open()
@@ -58,15 +58,15 @@ Partial Public Class BriveLix
 			Exit Sub
 		End If
 
-		adcp = 1
+		진행단계 = 1
 
-		addq = New frmPRINT
+		인쇄창 = New frmPRINT
 
 		' The new print form is added to al독립폼 as a two-item array of the form and an empty
 		' string.
-		al독립폼.Add(New Object() {addq, ""})
+		al독립폼.Add(New Object() {인쇄창, ""})
 
-		With addq
+		With 인쇄창
 			' Each spFIELD entry describes one column as name, format and alignment. The first is
 			' the row label with no format, and the other 21 use xxPICGUM, matching the columns 1
 			' to 21 filled below.
@@ -119,12 +119,12 @@ Partial Public Class BriveLix
 
 		' Equal start and end give a one-year subtitle; otherwise both years are shown.
 		If adct = adcu Then
-			addq.SubTitle = New String() {YEAR4(adct) & "년"}
+			인쇄창.SubTitle = New String() {YEAR4(adct) & "년"}
 		Else
-			addq.SubTitle = New String() {YEAR4(adct) & "년 ~ " & YEAR4(adcu)}
+			인쇄창.SubTitle = New String() {YEAR4(adct) & "년 ~ " & YEAR4(adcu)}
 		End If
 
-		With addq.fpS
+		With 인쇄창.fpS
 			' Clearing first makes rows start at index 0. Each row is then appended with RowCount
 			' += 1 and addressed as RowCount - 1.
 			.RowCount = 0
@@ -238,12 +238,12 @@ Partial Public Class BriveLix
 
 			End If
 
-			' One row is written per addo entry, in array order, reading addo 0-based through i -
+			' One row is written per 지점배열 entry, in array order, reading 지점배열 0-based through i -
 			' 1.
-			For i = 1 To addo.Length
+			For i = 1 To 지점배열.Length
 				.RowCount += 1 : row = .RowCount - 1
 
-				payIdx = addo(i - 1)
+				payIdx = 지점배열(i - 1)
 
 				' The row label comes from the 결제수단 record whose Idx is payIdx.
 				.Cells(row, 0).Text = GuraeReadFast(conn, "SELECT * FROM 결제수단 WHERE Idx=", payIdx, False, False)
@@ -353,7 +353,7 @@ Partial Public Class BriveLix
 
 		' The connection is closed before P합계출력 is called with column 0, and adcq then records
 		' that the report was fully built.
-		conn.Close() : addq.P합계출력(addq.fpS, 0)
+		conn.Close() : 인쇄창.P합계출력(인쇄창.fpS, 0)
 		adcq = True
 	End Sub
 

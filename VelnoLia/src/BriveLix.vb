@@ -18,9 +18,9 @@ Partial Public Class BriveLix
     End Sub
 
     Private adcl As ArrayList
-    Private adcn As Boolean
+    Private is로드완료 As Boolean
     ''' <summary>
-    ''' adcn is set only after setup. ck오늘_CheckedChanged exits while adcn is False, so its date
+    ''' is로드완료 is set only after setup. ck오늘_CheckedChanged exits while is로드완료 is False, so its date
     ''' settings take effect from checkbox changes made after loading. Clearing every branch check
     ''' at load starts the screen with no branch selected.
     ''' </summary>
@@ -29,7 +29,7 @@ Partial Public Class BriveLix
         addr.F지점준비(Me.lst지점, Me.rd본사, Me.rd지점, Me.rd본지점, Me.Tab지점, Me.gb본지점선택)
         Me.Tab지점.SelectedIndex = 1
         bt일괄취소_Click(sender, e)
-        adcn = True
+        is로드완료 = True
     End Sub
     ''' <summary>
     ''' Reads one joined row of per-branch counts. The argument a is both the selected column list
@@ -63,7 +63,7 @@ Partial Public Class BriveLix
     ''' </summary>
     Private Sub ck오늘_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
         If 등통(13448) Then Exit Sub
-        If Me.adcn = False Then Exit Sub
+        If Me.is로드완료 = False Then Exit Sub
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yyyy년 MM월 dd일"
         dt2.Format = DateTimePickerFormat.Custom
@@ -87,13 +87,13 @@ Partial Public Class BriveLix
     End Sub
 
     Private adco As Thread
-    Private adcp As Integer
+    Private 진행단계 As Integer
     Private adcq As Boolean
 
     ''' <summary>
     ''' Elapsed seconds are measured from adcr, captured when the job started; for example, a start
     ''' at 100 and a tick at 165 shows 65 seconds. Once adcq is True, F예약설정(False) stops this timer
-    ''' before the preview opens, so addq is shown on one tick only.
+    ''' before the preview opens, so 인쇄창 is shown on one tick only.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         F진행표시()
@@ -103,22 +103,22 @@ Partial Public Class BriveLix
             F예약설정(False)
             ' A setting of zero docks the preview inside n메인폼; any other value leaves it a
             ' separate window.
-            If cfg숫자("직송", "직송입력", "") = 0 Then addq.MdiParent = n메인폼
-            addq.Show()
+            If cfg숫자("직송", "직송입력", "") = 0 Then 인쇄창.MdiParent = n메인폼
+            인쇄창.Show()
         End If
     End Sub
     Private Sub F진행표시()
-        ' Skips the update when Maximum is zero or less, which would divide by zero, or when adcp
-        ' exceeds Maximum, which ProgressBar.Value rejects. For example, adcp 30 of 120 shows 25%.
-        If Me.PBar1.Maximum <= 0 Or Me.adcp > Me.PBar1.Maximum Then Return
-        Me.PBar1.Value = Me.adcp : Me.lbPer.Text = ROUND(Me.PBar1.Value / Me.PBar1.Maximum * 100, 1) & "%"
+        ' Skips the update when Maximum is zero or less, which would divide by zero, or when 진행단계
+        ' exceeds Maximum, which ProgressBar.Value rejects. For example, 진행단계 30 of 120 shows 25%.
+        If Me.PBar1.Maximum <= 0 Or Me.진행단계 > Me.PBar1.Maximum Then Return
+        Me.PBar1.Value = Me.진행단계 : Me.lbPer.Text = ROUND(Me.PBar1.Value / Me.PBar1.Maximum * 100, 1) & "%"
     End Sub
 
     Private adcr As Integer
     ''' <summary>
     ''' True enters job mode: the timer starts, report buttons are disabled, adcq is reset, the
     ''' start time is taken and the stop button becomes a cancel. False reverses this and also halts
-    ''' Timer예약실행. Both reset adcp and redraw the bar.
+    ''' Timer예약실행. Both reset 진행단계 and redraw the bar.
     ''' </summary>
     Private Sub F예약설정(ByVal a As Boolean)
         If 등통(13452) Then Exit Sub
@@ -139,7 +139,7 @@ Partial Public Class BriveLix
             bt종료.Text = "예약종료[종료]"
             Timer예약실행.Enabled = False   '인쇄실행중 중간
         End If
-        adcp = 0
+        진행단계 = 0
         F진행표시()
     End Sub
     Private Sub bt종료_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles bt종료.Click
@@ -197,7 +197,7 @@ Partial Public Class BriveLix
 
     End Sub
 
-    Private addq As frmPRINT
+    Private 인쇄창 As frmPRINT
     ' The branch helper the designer makes (m지점고정), under the name Load and the branch list use.
     Private ReadOnly Property addr As C지점고정
         Get
@@ -207,7 +207,7 @@ Partial Public Class BriveLix
     ''' <summary>
     ''' Branch array built by JIGARR만들기 from the checked list items and scope.
     ''' </summary>
-    Private addo() As Integer
+    Private 지점배열() As Integer
     ''' <summary>
     ''' Start and end dates as formatted by DTOC, passed on to DemoCheck.
     ''' </summary>
@@ -226,7 +226,7 @@ Partial Public Class BriveLix
         adcu = DTOC(dt2.Value, False, 0)
         If DemoCheck(adct, adcu, adcv, adcw, True) = False Then Exit Sub
 
-        addo = Me.addr.JIGARR만들기(Me.lst지점, Me.addn, Me.rd본사.Checked, Me.rd지점.Checked, True)
+        지점배열 = Me.addr.JIGARR만들기(Me.lst지점, Me.addn, Me.rd본사.Checked, Me.rd지점.Checked, True)
         If Me.addn = -1 Then Exit Sub
         ' Head office plus branches is refused here with a message, before job mode begins.
         If rd본지점.Checked Then MsgBox("본지점별 소계를 출력하시려면 직송이나 송수신으로 출력하십시요", MsgBoxStyle.OkOnly) : Exit Sub
@@ -234,8 +234,8 @@ Partial Public Class BriveLix
 
         ' The preview form is created after F예약설정 has reset adcq, and is registered in
         ' config.al독립폼 before F월간생산실적 starts the work.
-        addq = New frmPRINT
-        config.al독립폼.Add(New Object() {addq, ""})
+        인쇄창 = New frmPRINT
+        config.al독립폼.Add(New Object() {인쇄창, ""})
         Me.Cursor = Cursors.WaitCursor
         F월간생산실적()
     End Sub
