@@ -14,17 +14,17 @@ Partial Public Class BackupSQL
     Inherits Form
 
 
-    Private zt As String
+    Private 백업MDB연결문 As String
     Private zu As String
-    Private zv As String
-    Private zy As String
+    Private 서버연결문 As String
+    Private 진행단계문 As String
     Private zz() As String
     ''' <summary>
     ''' Filled by bt백업_Click with one {table name, format} pair for each server table that will be
     ''' copied.
     ''' </summary>
     Private aaa As ArrayList
-    Private aac As Thread
+    Private 백업스레드 As Thread
     Private aaf As Boolean
     Private aag As String
     Private aah As String
@@ -63,7 +63,7 @@ Partial Public Class BackupSQL
     End Sub
     Private Sub BackupSQL_FormClosing(ByVal 보낸이 As Object, ByVal 인수 As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Aborts the copy thread started by bt백업_Click if it exists, so a close mid-copy stops it.
-        If aac IsNot Nothing Then aac.Abort()
+        If 백업스레드 IsNot Nothing Then 백업스레드.Abort()
 
         ' Saves the settings as two drive-index digits followed by one flag character for each
         ' checkbox, "," meaning checked; for example, drive 3 with open-folder checked and
@@ -227,10 +227,10 @@ Partial Public Class BackupSQL
         ' connection strings.
         LOGO2015.ID클라우드(s아이디, s패스워드, XDBSOURCE)
 
-        zv = "Provider=SQLOLEDB;Data Source=" & XDBSOURCE & ";Initial Catalog=" & XDBDATABAS & ";uid=" & s아이디 & ";password=" & s패스워드
+        서버연결문 = "Provider=SQLOLEDB;Data Source=" & XDBSOURCE & ";Initial Catalog=" & XDBDATABAS & ";uid=" & s아이디 & ";password=" & s패스워드
         zu = "Provider=SQLOLEDB;Data Source=" & XDBSOURCE & ";Initial Catalog=" & XDBDATABAS & ";uid=" & s아이디 & ";password=" & s패스워드
         ' A Jet provider string that points at the Access backup file path.
-        zt = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & aah
+        백업MDB연결문 = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & aah
     End Sub
 
     Private Sub bt백업_Click(ByVal 보낸이 As Object, ByVal 인수 As EventArgs) Handles bt백업.Click
@@ -294,7 +294,7 @@ Partial Public Class BackupSQL
         Dim s형식 As String
         Dim s화일 As String = ""
 
-        c1 = New OleDbConnection(zv)
+        c1 = New OleDbConnection(서버연결문)
 
         Try
             c1.Open()
@@ -344,29 +344,29 @@ Partial Public Class BackupSQL
             End If
 
         Next
-        zy = ""
+        진행단계문 = ""
         Dim ad As ADOX.Catalog
 
         Try
-            ' zy records the last stage reached, so the error box shows where creation failed.
-            zy = "-----Backup화일 생성을 위한 Catalog New Create:"
+            ' 진행단계문 records the last stage reached, so the error box shows where creation failed.
+            진행단계문 = "-----Backup화일 생성을 위한 Catalog New Create:"
             ad = New ADOX.Catalog
 
 
             ' An existing Access file is reused; the catalog is created only when the file is
             ' missing.
             If Not File.Exists(aah) Then
-                zy = "-----'Backup화일 New Create SUCCESS:"
-                ad.Create(zt)
+                진행단계문 = "-----'Backup화일 New Create SUCCESS:"
+                ad.Create(백업MDB연결문)
 
             End If
 
-            zy = "-----Backup화일에 Table 생성을 위한 Catalog Set ActiveConnection:"
+            진행단계문 = "-----Backup화일에 Table 생성을 위한 Catalog Set ActiveConnection:"
             백업화일생성()
 
 
         Catch ex As Exception
-            MsgBox(ex.Message & "   ???????????????? " & Chr(13) & zy, MsgBoxStyle.Critical, msg1)
+            MsgBox(ex.Message & "   ???????????????? " & Chr(13) & 진행단계문, MsgBoxStyle.Critical, msg1)
             백업폴더생성임시(True)
             ck클라우드백업.Checked = False : Exit Sub
 
@@ -374,8 +374,8 @@ Partial Public Class BackupSQL
 
         ' Tables are copied on a background thread while tmBar polls every 300 ms; closing the
         ' form aborts this thread.
-        aac = New Thread(AddressOf 테이블CreateInsert)
-        aac.Start()
+        백업스레드 = New Thread(AddressOf 테이블CreateInsert)
+        백업스레드.Start()
 
 
         tmBar.Interval = 300

@@ -21,11 +21,11 @@ Partial Public Class BackupSQL
             tb패스워드.Focus()
             Exit Sub
         End If
-        zy = "DB고속백업시작"
+        진행단계문 = "DB고속백업시작"
 
 
         ' This connection uses config.ConnStr and only writes the log entry, so it is closed
-        ' before the backup. The backup itself runs on cnt1, which uses the zv connection string.
+        ' before the backup. The backup itself runs on cnt1, which uses the 서버연결문 connection string.
         Dim cnt As New OleDbConnection(config.ConnStr) : Dim cmd As OleDbCommand
 
         cnt.Open()
@@ -36,10 +36,10 @@ Partial Public Class BackupSQL
         cnt.Close()
 
         백업폴더생성임시(False)
-        zy = "화면구성설정"
+        진행단계문 = "화면구성설정"
         f화면구성설정()
 
-        Dim cnt1 As New OleDbConnection(zv)
+        Dim cnt1 As New OleDbConnection(서버연결문)
 
         '---------------------------------------------------------------------------------------
         '백업경로
@@ -52,7 +52,7 @@ Partial Public Class BackupSQL
         ' same seven folders come back each week of a year.
         Dim myDir As New System.IO.DirectoryInfo(저장폴더)
         If myDir.Exists = False Then
-            zy = "폴더생성"
+            진행단계문 = "폴더생성"
             myDir.Create()
         End If
 
@@ -82,7 +82,7 @@ Partial Public Class BackupSQL
                 저장절대위치 = 저장폴더 & config.XDBDATABAS & ".BAK"
                 저장상대위치 = "" & config.XDBDATABAS & "" & util.DTOC(config.x가상시계, True, 0) & ".BAK"
 
-                쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장상대위치 & "' WITH NOFORMAT, NOINIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandTimeout = 0 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
+                쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장상대위치 & "' WITH NOFORMAT, NOINIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : 진행단계문 = 쿼리문 : cmd.CommandTimeout = 0 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
 
 
                 '임대서버 전용
@@ -134,10 +134,10 @@ Partial Public Class BackupSQL
                 End If
 
             Catch ex As Exception
-                ' zy is appended to the message, so the user sees the step or the SQL text that
+                ' 진행단계문 is appended to the message, so the user sees the step or the SQL text that
                 ' was running when the error occurred.
                 frm대기화면.Close()
-                MsgBox(config.XDBSOURCE & "의" & ex.Message & " " & zy, MsgBoxStyle.Critical, "백업중 오류 (Not Found)")
+                MsgBox(config.XDBSOURCE & "의" & ex.Message & " " & 진행단계문, MsgBoxStyle.Critical, "백업중 오류 (Not Found)")
             End Try
         Else
 
@@ -150,7 +150,7 @@ Partial Public Class BackupSQL
                 저장절대위치 = 저장폴더 & config.XDBDATABAS & ".BAK"
                 저장상대위치 = "C:\" & config.XDBDATABAS & ".BAK"
 
-                쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장상대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandTimeout = 0 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
+                쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장상대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : 진행단계문 = 쿼리문 : cmd.CommandTimeout = 0 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
 
 
                 ' The condition holds when the source number is 0, or it is 192 and util.drAT
@@ -159,19 +159,19 @@ Partial Public Class BackupSQL
                 ' folder. Otherwise a second backup is written straight to 저장절대위치.
                 If (DB호스트IP = 0 OrElse (DB호스트IP = 192 AndAlso util.drAT("168", util.drLEFT(config.XDBSOURCE, 4), False) = 0)) Then
 
-                    zy = "저장경로로 이동"
+                    진행단계문 = "저장경로로 이동"
                     Try
                         ' Overwrite is True, so last week's file for the same weekday is replaced.
                         ' If the copy throws, the backup is rerun directly to the destination
                         ' instead.
                         File.Copy(저장상대위치, 저장절대위치, True)
                     Catch ex As Exception
-                        zy = "다른 이름으로 백업"
-                        쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
+                        진행단계문 = "다른 이름으로 백업"
+                        쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : 진행단계문 = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
                     End Try
 
                 Else
-                    쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : zy = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
+                    쿼리문 = "BACKUP DATABASE [" & config.XDBDATABAS & "] TO  DISK = N'" & 저장절대위치 & "' WITH NOFORMAT, INIT, NAME = N'-Full Database Backup', SKIP, REWIND, NOUNLOAD,  STATS = 10" : 진행단계문 = 쿼리문 : cmd.CommandText = 쿼리문 : cmd.ExecuteNonQuery()
                 End If
 
                 '대기화면 정리
@@ -188,7 +188,7 @@ Partial Public Class BackupSQL
 
             Catch ex As Exception
                 frm대기화면.Close()
-                MsgBox(config.XDBSOURCE & "의" & ex.Message & " " & zy, MsgBoxStyle.Critical, "백업중 오류 (Error)")
+                MsgBox(config.XDBSOURCE & "의" & ex.Message & " " & 진행단계문, MsgBoxStyle.Critical, "백업중 오류 (Error)")
             End Try
 
         End If

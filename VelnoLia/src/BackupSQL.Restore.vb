@@ -78,7 +78,7 @@ Partial Public Class BackupSQL
             Exit Sub
         End If
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(zt)
+        Dim cn As New System.Data.OleDb.OleDbConnection(백업MDB연결문)
         Dim dt전체, dt As DataTable
         Dim ii, n As Integer
         Dim s, TB, QRY, S2, S5 As String
@@ -130,10 +130,10 @@ Partial Public Class BackupSQL
         Next
 
 
-        zy = ""
+        진행단계문 = ""
 
         Try
-            zy = "T_CONTROL"
+            진행단계문 = "T_CONTROL"
             F사전처리쿼리적용()
         Catch ex As Exception
             MessageBox.Show("사전처리쿼리적용" + ex.Message)
@@ -142,8 +142,8 @@ Partial Public Class BackupSQL
         End Try
         ' The copy runs on its own thread so the form and the timer keep updating while rows are
         ' inserted.
-        aac = New System.Threading.Thread(AddressOf DOBACKUP)
-        aac.Start()
+        백업스레드 = New System.Threading.Thread(AddressOf DOBACKUP)
+        백업스레드.Start()
 
         tmBar.Interval = 300
         tmBar.Enabled = True
@@ -180,7 +180,7 @@ Partial Public Class BackupSQL
 
             ' Each source table is read fully into memory before inserting; a read failure ends
             ' the application through End.
-            da = New System.Data.OleDb.OleDbDataAdapter("select * from " & TB, zt)
+            da = New System.Data.OleDb.OleDbDataAdapter("select * from " & TB, 백업MDB연결문)
             Try
                 dt = New DataTable()
                 da.Fill(dt)

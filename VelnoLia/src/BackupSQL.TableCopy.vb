@@ -19,7 +19,7 @@ Partial Public Class BackupSQL
         pbarSUB.Value = 0
 
         'DBNEW
-        aam = New OleDbConnection(zt)
+        aam = New OleDbConnection(백업MDB연결문)
         aam.Open()
 
         Dim cmdINSERT As OleDbCommand = Nothing
@@ -112,7 +112,7 @@ Partial Public Class BackupSQL
             ' If the source can't be read, the user is warned, the error is logged, and the whole
             ' backup stops at this table.
             Try
-                adp_NEW = New OleDbDataAdapter(zx, zv)
+                adp_NEW = New OleDbDataAdapter(zx, 서버연결문)
                 dt_NEW = New DataTable
 
                 adp_NEW.Fill(dt_NEW)

@@ -247,14 +247,14 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
     End Function
 
     ''' <summary>
-    ''' Drops every user table that the zt connection reports, then creates one table per aaa item.
+    ''' Drops every user table that the 백업MDB연결문 connection reports, then creates one table per aaa item.
     ''' DBCreate.DBCreate1 builds the SQL from the caption, and STRT swaps the caption-based marker
     ''' for the table name. A failing statement throws and skips the remaining steps.
     ''' </summary>
     Private Sub 백업화일생성()
         Dim cmd2003 As System.Data.OleDb.OleDbCommand
 
-        aam = New System.Data.OleDb.OleDbConnection(zt)
+        aam = New System.Data.OleDb.OleDbConnection(백업MDB연결문)
         aam.Open()
         Try
 
@@ -269,7 +269,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             ' Column 2 of a row in the Tables schema table is TABLE_NAME.
             tbl = EXSchemaTable.Rows(i).ItemArray(2)
             zx = "Drop Table " & tbl
-            zy = zx
+            진행단계문 = zx
             cmd2003 = New System.Data.OleDb.OleDbCommand(zx, aam)
             Try
                 cmd2003.ExecuteNonQuery()
@@ -288,7 +288,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
 
             zx = DBCreate.DBCreate1(tb, True)
             zx = STRT(zx, "테이블생성>>테이블3" & tb, "테이블생성>>테이블3" & ta)
-            zy = zx
+            진행단계문 = zx
             cmd2003 = New System.Data.OleDb.OleDbCommand(zx, aam)
             Try
                 cmd2003.ExecuteNonQuery()
@@ -301,12 +301,12 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
         End Try
     End Sub
     ''' <summary>
-    ''' Runs the same drop-then-create sequence on zv using the items in 재생성테이블목록, and passes False to
+    ''' Runs the same drop-then-create sequence on 서버연결문 using the items in 재생성테이블목록, and passes False to
     ''' DBCreate1. The connection is local to this method rather than kept in aam.
     ''' </summary>
     Private Sub xDB바로생성을위한테이블생성()
         Dim cm As System.Data.OleDb.OleDbCommand
-        Dim cn As New System.Data.OleDb.OleDbConnection(zv)
+        Dim cn As New System.Data.OleDb.OleDbConnection(서버연결문)
 
 
         cn.Open()
@@ -322,7 +322,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
         For i As Integer = 0 To EXSchemaTable.Rows.Count - 1
             tbl = EXSchemaTable.Rows(i).ItemArray(2)
             zx = "Drop Table " & tbl
-            zy = zx
+            진행단계문 = zx
             cm = New System.Data.OleDb.OleDbCommand(zx, cn)
             cm.ExecuteNonQuery()
         Next
@@ -335,7 +335,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             zx = DBCreate.DBCreate1(tb, False)
             zx = STRT(zx, "테이블생성>>테이블3" & tb, "테이블생성>>테이블3" & ta)
             zx = STRT(zx, "", "")
-            zy = zx
+            진행단계문 = zx
             cm = New System.Data.OleDb.OleDbCommand(zx, cn)
             cm.ExecuteNonQuery()
         Next

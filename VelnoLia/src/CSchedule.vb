@@ -47,10 +47,10 @@ Public Class CSchedule
 
 
     ''' <summary>
-    ''' cmf and cmg are parallel key/title lists that F기념일 recreates on every call.
+    ''' 기념일키목록 and 기념일제목목록 are parallel key/title lists that F기념일 recreates on every call.
     ''' </summary>
-    Private cmf As New ArrayList()
-    Private cmg As New ArrayList()
+    Private 기념일키목록 As New ArrayList()
+    Private 기념일제목목록 As New ArrayList()
 
     '검사실시간알람################################################################################################
     Public Function F실시간알람읽기(ByVal d오늘 As Date) As DataTable
@@ -614,14 +614,14 @@ nextt:
         al공휴일2.Add("1009") : al공휴일제목2.Add("한글날")
         al공휴일2.Add("1225") : al공휴일제목2.Add("성탄절")
 
-        cmf = New ArrayList()
-        cmg = New ArrayList()
-        ' Two blank pairs follow the filled ones, so cmf and cmg keep equal counts.
-        cmf.Add("4478") : cmg.Add("대통령령 제24480호 근로자의 날")
-        cmf.Add("4421") : cmg.Add("대통령령 18393호 행정부 대국민 선포식")
-        cmf.Add("2005") : cmg.Add("어린이날")
-        cmf.Add("") : cmg.Add("")
-        cmf.Add("") : cmg.Add("")
+        기념일키목록 = New ArrayList()
+        기념일제목목록 = New ArrayList()
+        ' Two blank pairs follow the filled ones, so 기념일키목록 and 기념일제목목록 keep equal counts.
+        기념일키목록.Add("4478") : 기념일제목목록.Add("대통령령 제24480호 근로자의 날")
+        기념일키목록.Add("4421") : 기념일제목목록.Add("대통령령 18393호 행정부 대국민 선포식")
+        기념일키목록.Add("2005") : 기념일제목목록.Add("어린이날")
+        기념일키목록.Add("") : 기념일제목목록.Add("")
+        기념일키목록.Add("") : 기념일제목목록.Add("")
 
         '고무절-불규칙###################################################################################################################################################
         '공휴일 선포 하고 싶을땐.. 평일불규칙.cht의 1번째 부터 99번까지 사용해라 총100건.

@@ -22,12 +22,12 @@ Partial Public Class C카드단말기
     ''' <summary>
     ''' Holds the is요청과완료금액체크 flag from the latest CARD영수증인쇄 call.
     ''' </summary>
-    Dim dce As Boolean
+    Dim is요청완료금액체크 As Boolean
     Public Sub CARD영수증인쇄(ByVal is인쇄only As Boolean, ByVal is요청과완료금액체크 As Boolean)
         ' Nothing happens, not even logging, unless card use is enabled in config.
         If config.CARD_사용 = True Then
             Call util.DebugToFile("카드단말기승인 인쇄", False)
-            dce = is요청과완료금액체크
+            is요청완료금액체크 = is요청과완료금액체크
 
             Dim protcolDev As Integer
             Dim pos_과세 As Integer

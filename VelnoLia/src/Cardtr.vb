@@ -47,11 +47,11 @@ Partial Public Class C카드단말기
             pc봉사료 = drVAL(pCardResult.봉사료, True)
             pc합계 = drVAL(pCardResult.금액, True)
 
-            ' If the terminal approved a total different from the requested GUM, dce shows both
-            ' amounts and keeps the reply-based figures. Without dce the requested figures replace
+            ' If the terminal approved a total different from the requested GUM, is요청완료금액체크 shows both
+            ' amounts and keeps the reply-based figures. Without is요청완료금액체크 the requested figures replace
             ' them.
             If drVAL(pCardResult.금액, True) <> pCardInfo.GUM Then
-                If dce Then
+                If is요청완료금액체크 Then
                     MsgBox("승인금액이 달라서 처리할 수 없습니다." & _
                             TRG(pCardInfo.GUM, xxPICGUM).Trim & " vs " & TRG(CDec(drVAL(pCardResult.금액, True)), xxPICGUM).Trim & "", MsgBoxStyle.Critical, "오류")
                 Else

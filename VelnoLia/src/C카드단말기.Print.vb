@@ -71,11 +71,11 @@ Partial Public Class C카드단말기
                 d봉사료 = CDbl(drVAL(pCardResult.봉사료, True))
                 d금액 = CDbl(drVAL(pCardResult.금액, True))
                 ' If the terminal's approved amount differs from the requested GUM, one of two
-                ' things happens. With dce set, a message shows both amounts and the terminal
+                ' things happens. With is요청완료금액체크 set, a message shows both amounts and the terminal
                 ' figures stay in place. Otherwise all four values are recomputed from pCardInfo,
                 ' so the slip shows the requested amounts.
                 If drVAL(pCardResult.금액, True) <> Convert.ToDouble(pCardInfo.GUM) Then
-                    If dce Then
+                    If is요청완료금액체크 Then
                         MsgBox("수정전금액" & pCardInfo.GUM.TRG(config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(348446)).Trim & _
                         "과 수정후금액" & CDec(drVAL(pCardResult.금액, True)).TRG(config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(348484)).Trim & "이 일치하지 않습니다.", MsgBoxStyle.Critical, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(348524))
                     Else
