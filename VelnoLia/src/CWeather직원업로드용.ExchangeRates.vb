@@ -8,12 +8,12 @@ Partial Public Class CWeather직원업로드용
     ''' Downloads the weather service's XML for today (F현재예보_직원업로드용) and tomorrow (F내일예보_직원업로드용) and a bank's
     ''' exchange-rate page (F환율정보_직원업로드용), reduces each to summary text, and stores the raw text
     ''' through WriteXML서버 on the given connection. Results are handed back through shared fields
-    ''' rather than return values: cws holds the weather line, cww the rate timestamp, 환율줄목록 the coded
-    ''' rate entries and cwx those entries joined. cxh receives error messages, and cxs is only ever
-    ''' appended to, so it grows across calls to F내일예보_직원업로드용. Both weather methods reset cws at the start,
-    ''' so a caller must read cws after one weather call before making the next.
+    ''' rather than return values: 날씨줄 holds the weather line, 환율시각 the rate timestamp, 환율줄목록 the coded
+    ''' rate entries and 환율문자열 those entries joined. 오류메시지 receives error messages, and 내일예보기록 is only ever
+    ''' appended to, so it grows across calls to F내일예보_직원업로드용. Both weather methods reset 날씨줄 at the start,
+    ''' so a caller must read 날씨줄 after one weather call before making the next.
     ''' </summary>
-    Dim cws, cww, cwx As String
+    Dim 날씨줄, 환율시각, 환율문자열 As String
     ''' <summary>
     ''' One entry for each rate line from index 3 on, each prefixed with a code so that Array.Sort
     ''' puts the listed currencies first, in code order, and every other currency after them.
@@ -22,7 +22,7 @@ Partial Public Class CWeather직원업로드용
 
     ''' <summary>
     ''' Downloads the current forecast on every call, with no lookup in the store, and leaves the
-    ''' temperature and humidity line in cws. Returns False when the reply is empty, too short or
+    ''' temperature and humidity line in 날씨줄. Returns False when the reply is empty, too short or
     ''' fails to parse.
     ''' </summary>
     Private Function F현재예보_직원업로드용(ByVal a As OleDbConnection) As Boolean
@@ -41,13 +41,13 @@ Partial Public Class CWeather직원업로드용
         Dim cS As WebClient = New WebClient
         aaa = New XmlDocument
         Dim xxw = ""
-        cws = ""
+        날씨줄 = ""
         Try
             cS.Encoding = Encoding.UTF8
             ss = cS.DownloadString(url)
             ' An empty reply stops here, before LoadXml would throw on it.
             If ss.Length = 0 Then
-                cws = "한반도 날씨에 접근할 수 없습니다. Return 0" : Return False
+                날씨줄 = "한반도 날씨에 접근할 수 없습니다. Return 0" : Return False
             End If
             aaa.LoadXml(ss)
             ' ta is read before the length check so that the short-reply message can report it.
@@ -56,7 +56,7 @@ Partial Public Class CWeather직원업로드용
             ' A reply under 250 characters is treated as carrying no forecast, even though it
             ' parsed.
             If ss.Length < 250 Then
-                cws = "기상청 정보 없음 : 제공시간:" & ta & vbCrLf : Return False
+                날씨줄 = "기상청 정보 없음 : 제공시간:" & ta & vbCrLf : Return False
             End If
             aa = aaa.GetElementsByTagName("TEMP")
             e2 = aaa.GetElementsByTagName("REH")
@@ -67,7 +67,7 @@ Partial Public Class CWeather직원업로드용
             If aa.Count = 0 Then
                 c4 = "#002.기온(☃) 정보 없음"
 
-                cws = c4
+                날씨줄 = c4
                 Return True
             End If
             ' Only the first TEMP, REH, WS and WD elements in document order are read.
@@ -89,9 +89,9 @@ Partial Public Class CWeather직원업로드용
             c3 = util.STRT(c3, " [16방위]", "")
             c3 = c3 & "간)"
 
-            cws = c4
+            날씨줄 = c4
         Catch ex As Exception
-            cxh = "기상청 자료 오류 발생  : " & ex.Message : Return False
+            오류메시지 = "기상청 자료 오류 발생  : " & ex.Message : Return False
         Finally
             cS.Dispose()
         End Try
@@ -102,7 +102,7 @@ Partial Public Class CWeather직원업로드용
     ''' <summary>
     ''' Gets tomorrow's forecast from a copy stored under an hour-stamped key when there is one,
     ''' downloads it when there is not, and otherwise falls back to older stored keys. The parsed
-    ''' line goes to cws in the same way as in F현재예보_직원업로드용.
+    ''' line goes to 날씨줄 in the same way as in F현재예보_직원업로드용.
     ''' </summary>
     Private Function F내일예보_직원업로드용(ByVal a As OleDbConnection) As Boolean
         Dim c1, c2, c3, c4 As String
@@ -125,7 +125,7 @@ Partial Public Class CWeather직원업로드용
         t3 = Format(Now().AddDays(-1), "yyyyMMdd") & "22" ' 전날 22시 자료. 1시간 적은 수임
         tk = t1
         ss = ReadXML서버(a, tk)
-        cws = ""
+        날씨줄 = ""
         Try
             ' Stored text under 300 characters counts as absent, so the forecast is downloaded.
             ' Otherwise d4 records that the data came from the store.
@@ -136,7 +136,7 @@ Partial Public Class CWeather직원업로드용
                 Try
                     ss = cS.DownloadString(xurl)
                 Catch ex As Exception
-                    cxh = "기상청 자료 오류 발생  : " & ex.Message
+                    오류메시지 = "기상청 자료 오류 발생  : " & ex.Message
                 End Try
             Else
                 d4 = True
@@ -159,18 +159,18 @@ Partial Public Class CWeather직원업로드용
                 End If
             End If
             If ss.Length = 0 Then
-                cws = "한반도 날씨에 접근할 수 없습니다. Return 0"
-                ' The trace in cxs records d4 and the last key tried, so the path through the
+                날씨줄 = "한반도 날씨에 접근할 수 없습니다. Return 0"
+                ' The trace in 내일예보기록 records d4 and the last key tried, so the path through the
                 ' fallbacks can be followed.
-                cxs = cxs & " ... " & d4.ToString & " " & tk & " " & cws
+                내일예보기록 = 내일예보기록 & " ... " & d4.ToString & " " & tk & " " & 날씨줄
                 Return False
             End If
             aaa.LoadXml(ss)
             Dim ta As String = aaa.LastChild.FirstChild.LastChild.InnerText
             Dim tb As String = aaa.LastChild.LastChild.InnerText
-            cxs = cxs & " ... " & d4.ToString & " " & tk & " " & util.drLEFT(tb, 17)
+            내일예보기록 = 내일예보기록 & " ... " & d4.ToString & " " & tk & " " & util.drLEFT(tb, 17)
             If ss.Length < 250 Then
-                cws = "기상청 정보 없음 : 제공시간:" & ta
+                날씨줄 = "기상청 정보 없음 : 제공시간:" & ta
                 Return False
             End If
             aa = aaa.GetElementsByTagName("TEMP")
@@ -180,7 +180,7 @@ Partial Public Class CWeather직원업로드용
             If aa.Count = 0 Then
                 c4 = "#002.기온(☃) 정보 없음"
 
-                cws = c4
+                날씨줄 = c4
                 Return True
             End If
             c1 = util.STRT(aa(0).InnerText, "<TEMP>", "</TEMP>")
@@ -201,9 +201,9 @@ Partial Public Class CWeather직원업로드용
             c3 = util.STRT(c3, " [16방위]", "")
             c3 = c3 & "간)"
 
-            cws = c4
+            날씨줄 = c4
         Catch ex As Exception
-            cxh = "기상청 자료 오류 발생  : " & ex.Message : Return False
+            오류메시지 = "기상청 자료 오류 발생  : " & ex.Message : Return False
         Finally
             cS.Dispose()
         End Try
@@ -216,7 +216,7 @@ Partial Public Class CWeather직원업로드용
         Return True
     End Function
     ''' <summary>
-    ''' Downloads the rate page as lines of text, puts its timestamp in cww and builds cwx from the
+    ''' Downloads the rate page as lines of text, puts its timestamp in 환율시각 and builds 환율문자열 from the
     ''' coded, sorted rate lines. Returns False when the page has fewer than seven lines or parsing
     ''' fails.
     ''' </summary>
@@ -232,7 +232,7 @@ Partial Public Class CWeather직원업로드용
         Try
             xxr = cS.DownloadString(url)
         Catch ex As Exception
-            cxh = "#003.환율 다운로드 오류  : " & ex.Message
+            오류메시지 = "#003.환율 다운로드 오류  : " & ex.Message
             Return False
         Finally
             cS.Dispose()
@@ -243,7 +243,7 @@ Partial Public Class CWeather직원업로드용
         Dim xs() As String = util.drSPLIT(xxr, ControlChars.Lf, 0, 1000)
         If xs.Length < 7 Then
 
-            cxh = "#003.환율값 전체 줄수 오류"
+            오류메시지 = "#003.환율값 전체 줄수 오류"
             xs = util.drSPLIT(xxr, ControlChars.CrLf, 0, 1000)
             If xs.Length < 7 Then Return False
         End If
@@ -254,9 +254,9 @@ Partial Public Class CWeather직원업로드용
         Try
             ' Line index 1 carries the timestamp after the preserve marker. Lines from index 3 on
             ' are the rates.
-            cww = util.STRT(f1.Item(1).ToString, "xml:space=""preserve"">", "")
-            cww = util.STRT(cww, "<br>", "T")
-            cww = cww & " " & util.YOIL(cww, False) & "00"
+            환율시각 = util.STRT(f1.Item(1).ToString, "xml:space=""preserve"">", "")
+            환율시각 = util.STRT(환율시각, "<br>", "T")
+            환율시각 = 환율시각 & " " & util.YOIL(환율시각, False) & "00"
             ' An upper bound of Count minus 4 gives one slot for each line from index 3. For
             ' example, 10 lines give bound 6, which is 7 slots for indices 3 to 9.
             ReDim 환율줄목록(f1.Count - 1 - 3)
@@ -286,16 +286,16 @@ Partial Public Class CWeather직원업로드용
                 End If
             Next
             Array.Sort(환율줄목록)
-            cwx = ""
+            환율문자열 = ""
             For i = 0 To 환율줄목록.Length - 1
                 ' Every entry, including the last one, is followed by the same fixed suffix.
-                cwx = cwx & 환율줄목록(i) & "#160CTI#162개#128T/"
+                환율문자열 = 환율문자열 & 환율줄목록(i) & "#160CTI#162개#128T/"
             Next
-            If util.drRIGHT(cwx, 1) = "T" Then cwx = util.drLEFT(cwx, cwx.Length - 1)
+            If util.drRIGHT(환율문자열, 1) = "T" Then 환율문자열 = util.drLEFT(환율문자열, 환율문자열.Length - 1)
 
 
         Catch ex As Exception
-            cxh = "#003.환율 파일 부분읽기 오류  : " & ex.Message
+            오류메시지 = "#003.환율 파일 부분읽기 오류  : " & ex.Message
             Return False
         End Try
         ' The raw page is stored under the bank key only when it is longer than 250 characters and

@@ -20,7 +20,7 @@ Partial Public Class CWeather직원업로드용
     Private cwk As String
     Private cwm As String
 
-    Private cxs As String
+    Private 내일예보기록 As String
 
     ''' <summary>
     ''' Always downloads, and always writes the stored copy under a fixed name. Any exception
@@ -86,7 +86,7 @@ Partial Public Class CWeather직원업로드용
             tbl.Columns.Add(New DataColumn("telno", Type.GetType("System.String")))
             tbl.Columns.Add(New DataColumn("schdmsg", Type.GetType("System.String")))
 
-            cxh = "프로그램"
+            오류메시지 = "프로그램"
             If xItems.HasChildNodes Then
                 xValues = xItems.ChildNodes
                 ' In each group, child 0 is skipped, child 1 gives the doc value for every row,
@@ -123,7 +123,7 @@ Partial Public Class CWeather직원업로드용
                     Next
                 Next
             End If
-            cxh = "데이타변경"
+            오류메시지 = "데이타변경"
 
             tbl.DefaultView.Sort = "między_dniami"
 
@@ -198,9 +198,9 @@ Partial Public Class CWeather직원업로드용
             End If
             xmlDoc.LoadXml(LOADSTR)
 
-            ' Runs on every call and adds a query-style fragment to cxs, including the header text
-            ' passed through drLEFT with 21. Nothing in this class clears cxs.
-            cxs = cxs & "&hadread=" & hadread.ToString & "&filedate=" & xfilename & "&reqnumber=" & drLEFT(xmlDoc.LastChild.FirstChild.InnerText, 21) & "&schdid="
+            ' Runs on every call and adds a query-style fragment to 내일예보기록, including the header text
+            ' passed through drLEFT with 21. Nothing in this class clears 내일예보기록.
+            내일예보기록 = 내일예보기록 & "&hadread=" & hadread.ToString & "&filedate=" & xfilename & "&reqnumber=" & drLEFT(xmlDoc.LastChild.FirstChild.InnerText, 21) & "&schdid="
 
             Dim xdoc As New XmlDocument
 
@@ -234,7 +234,7 @@ Partial Public Class CWeather직원업로드용
             tbl.Columns.Add(New DataColumn("telno", Type.GetType("System.String")))
             tbl.Columns.Add(New DataColumn("schdmsg", Type.GetType("System.String")))
 
-            cxh = "프로그램"
+            오류메시지 = "프로그램"
             If xItems.HasChildNodes Then
                 xValues = xItems.ChildNodes
                 For i = 0 To xValues.Count - 1
@@ -264,7 +264,7 @@ Partial Public Class CWeather직원업로드용
                     Next
                 Next
             End If
-            cxh = "데이타변경"
+            오류메시지 = "데이타변경"
 
 
             tbl.DefaultView.Sort = "między_dniami"

@@ -29,7 +29,7 @@ Partial Public Class CWeather직원업로드용
 
         ArryQUERY = {"", "기아", "현대 대형", "대성", "현대 모닝"}
 
-        ' These fields are cleared so each call starts fresh. cxh is not cleared, so an earlier
+        ' These fields are cleared so each call starts fresh. 오류메시지 is not cleared, so an earlier
         ' error message stays until a later failure overwrites it.
         cwi = ""
 
@@ -143,7 +143,7 @@ Partial Public Class CWeather직원업로드용
         Catch EX As Exception
             ' Download, parse and field failures all land here. cwi and the lists keep whatever
             ' was appended before the failure, and nothing is saved.
-            cxh = "처리중 오류발생" + EX.Message
+            오류메시지 = "처리중 오류발생" + EX.Message
             Return False
         Finally
             clsWeather.Dispose()

@@ -175,7 +175,7 @@ Partial Public Class CWeather직원업로드용
         Catch ex As Exception
             ' Any failure while downloading, parsing or reading the items skips WriteXML서버, so the
             ' raw XML is stored only after a full successful parse.
-            cxh = "날씨정보를 가져오지 못했습니다. - " & ex.Message
+            오류메시지 = "날씨정보를 가져오지 못했습니다. - " & ex.Message
             Return False
         Finally
             webclient.Dispose()

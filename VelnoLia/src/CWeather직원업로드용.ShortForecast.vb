@@ -12,7 +12,7 @@ Partial Public Class CWeather직원업로드용
     Private cwq As String
     Private cwr As String
 
-    Private cxh As String
+    Private 오류메시지 As String
 
     Public Function F현재날씨XML_SUB_초단기예보_직원업로드(ByVal HostConn As OleDbConnection, ByVal c지역 As String, ByVal XML코드 As String, ByVal ServiceUrl As String) As String
         Dim Client As New WebClient
@@ -187,8 +187,8 @@ Partial Public Class CWeather직원업로드용
 
         Catch ex As Exception
             ' Any exception, including a failed download or a missing child node, records its
-            ' message in cxh and skips the database write.
-            cxh = "오류:" & ex.Message
+            ' message in 오류메시지 and skips the database write.
+            오류메시지 = "오류:" & ex.Message
             Return False
         Finally
             Client.Dispose()

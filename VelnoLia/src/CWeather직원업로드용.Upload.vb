@@ -77,7 +77,7 @@ Partial Public Class CWeather직원업로드용
             dataTime = doc.body.header.tm.InnerText
             rndm = doc.John_Doe.header.update.InnerText
 
-            cxs = cxs & Space(1) & GOODDATE.ToString & Space(1) & dataDate & Space(1) & rndm & Space(1)
+            내일예보기록 = 내일예보기록 & Space(1) & GOODDATE.ToString & Space(1) & dataDate & Space(1) & rndm & Space(1)
 
             ' Cleared so that the first tm value met in the loop becomes the base time.
             cwl = ""
@@ -155,7 +155,7 @@ Partial Public Class CWeather직원업로드용
             Next
 
         Catch J1 As Exception
-            cxh = "작업도중 HTML문서 구문분석에서 문제발생 [" & J1.Message
+            오류메시지 = "작업도중 HTML문서 구문분석에서 문제발생 [" & J1.Message
             Return False
         Finally
             wc.Dispose()
@@ -278,10 +278,10 @@ Partial Public Class CWeather직원업로드용
                 End If
             Next
 
-            ' Update sends the added and modified rows, and any failure is recorded in cxh.
+            ' Update sends the added and modified rows, and any failure is recorded in 오류메시지.
             SDA.Update(dstData)
         Catch ex As Exception
-            cxh = "직원동기화 작업도중 문제발생 [" & ex.Message
+            오류메시지 = "직원동기화 작업도중 문제발생 [" & ex.Message
         End Try
     End Sub
 

@@ -23,13 +23,13 @@ Partial Public Class Desk서비스메신저
     ''' </summary>
     Private 칼럼폭설정 As String
     ''' <summary>
-    ''' 저장화면설정 is the saved layout string and hpr a second stored value whose first character sets
-    ''' ctm완료답변제외. hps is the default layout, hpt the key the layout is read from, and hpu the key
-    ''' for hpr.
+    ''' 저장화면설정 is the saved layout string and 완료답변제외설정 a second stored value whose first character sets
+    ''' ctm완료답변제외. 기본화면설정 is the default layout, hpt the key the layout is read from, and hpu the key
+    ''' for 완료답변제외설정.
     ''' </summary>
     Private 저장화면설정 As String
-    Private hpr As String
-    Private hps As String = ""
+    Private 완료답변제외설정 As String
+    Private 기본화면설정 As String = ""
     Private hpt As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("hpt")
     Private hpu As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("hpu")
     Private hpv As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("hpv")
@@ -107,12 +107,12 @@ Partial Public Class Desk서비스메신저
         If is보조창모드 Then
             hpt = hpv
         End If
-        ' The layout is read with hps as the default. A value that is present but blank is
-        ' replaced by hps on the next line.
-        저장화면설정 = cfgRead(hpt, hps, "")   '화면사이즈
-        hpr = cfgRead(hpu, "", "")
+        ' The layout is read with 기본화면설정 as the default. A value that is present but blank is
+        ' replaced by 기본화면설정 on the next line.
+        저장화면설정 = cfgRead(hpt, 기본화면설정, "")   '화면사이즈
+        완료답변제외설정 = cfgRead(hpu, "", "")
 
-        If 저장화면설정.Trim = "" Then 저장화면설정 = hps
+        If 저장화면설정.Trim = "" Then 저장화면설정 = 기본화면설정
         '화면크기
         MainUt.F폼조정_독립(Me, drVAL(SUBS(저장화면설정, 9, 5), True), drVAL(SUBS(저장화면설정, 14, 5), True), drVAL(SUBS(저장화면설정, 5, 4), True), drVAL(SUBS(저장화면설정, 1, 4), True), False)
         ' Characters 1-4, 5-8, 9-13 and 14-18 of 저장화면설정 are the four numbers given to F폼조정_독립 above.
@@ -121,8 +121,8 @@ Partial Public Class Desk서비스메신저
 
         ' A saved width list shorter than the default list is thrown away for the default. For
         ' example, 30 saved characters against 60 default characters means the default is used.
-        If 칼럼폭설정.TrimEnd.Length < SUBS(hps, 19, 10000000).TrimEnd.Length Then
-            칼럼폭설정 = SUBS(hps, 19, 10000000)
+        If 칼럼폭설정.TrimEnd.Length < SUBS(기본화면설정, 19, 10000000).TrimEnd.Length Then
+            칼럼폭설정 = SUBS(기본화면설정, 19, 10000000)
         End If
 
         hqk = New fp유틸(fp)
@@ -286,8 +286,8 @@ Partial Public Class Desk서비스메신저
         Next
         칼럼폭설정 = SUBS(칼럼폭설정, fpS.Columns.Count * 3 + 1, 10000000)
 
-        ' The menu item is ticked when the first character of hpr matches the stored marker.
-        ctm완료답변제외.Checked = SUBS(hpr, 1, 1) = 교체(131956)
+        ' The menu item is ticked when the first character of 완료답변제외설정 matches the stored marker.
+        ctm완료답변제외.Checked = SUBS(완료답변제외설정, 1, 1) = 교체(131956)
     End Sub
 
     Private Sub 화면초기화()

@@ -18,7 +18,7 @@ Partial Public Class Desk서비스메신저
         If 저장화면설정 <> s1 Then cfg(hpt, s1)
 
         Dim s2 As String = StrIF(ctm완료답변제외.Checked, 교체(131956), "")
-        If hpr <> s2 Then cfg(hpu, s2)
+        If 완료답변제외설정 <> s2 Then cfg(hpu, s2)
     End Sub
 
 End Class
