@@ -3,7 +3,7 @@ Imports EXS
 Partial Public Class BARCODE
     Inherits System.Windows.Forms.Form
 
-    Private asg As fp유틸
+    Private fp외부제작유틸 As fp유틸
 
     Private Sub F외부제작수정채우기()
 
@@ -58,13 +58,13 @@ Partial Public Class BARCODE
                 End If
 
                 If j = 2 Then
-                    Me.fpS.Cells(Temprowindex, asg.pos(FLD_QTY_CNT, True, True)).Text = 1
+                    Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_QTY_CNT, True, True)).Text = 1
                     ' The leftover row always has a package count of 1 and holds the drMOD value,
                     ' formatted with config.xxPICEA.
-                    Me.fpS.Cells(Temprowindex, asg.pos(FLD_QTY, True, True)).Text = util.TRA(util.drMOD(qty, minPOKqty), config.xxPICEA, , -1, -1).Trim
+                    Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_QTY, True, True)).Text = util.TRA(util.drMOD(qty, minPOKqty), config.xxPICEA, , -1, -1).Trim
                 ElseIf inqtyCNT > 0 Then
-                    Me.fpS.Cells(Temprowindex, asg.pos(FLD_QTY_CNT, True, True)).Text = inqtyCNT
-                    Me.fpS.Cells(Temprowindex, asg.pos(FLD_QTY, True, True)).Text = util.TRA(minPOKqty, config.xxPICEA, , -1, -1).Trim
+                    Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_QTY_CNT, True, True)).Text = inqtyCNT
+                    Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_QTY, True, True)).Text = util.TRA(minPOKqty, config.xxPICEA, , -1, -1).Trim
                 End If
             Next
         Next
@@ -155,19 +155,19 @@ Partial Public Class BARCODE
                 Me.fpS.RowCount += 1
                 Temprowindex = Me.fpS.RowCount - 1
                 F외부제작행출력(Conn, Temprowindex, i)
-                Me.fpS.Cells(Temprowindex, asg.pos(FLD_QTY_CNT, True, True)).Text = 1
+                Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_QTY_CNT, True, True)).Text = 1
                 ' Every row gets minPOKqty here. The capped TmpQty is used only in the lot barcode
                 ' text.
-                Me.fpS.Cells(Temprowindex, asg.pos(FLD_QTY, True, True)).Text = minPOKqty
+                Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_QTY, True, True)).Text = minPOKqty
                 If TTTDe.isLOT Then
                     bbb = util.TRA(TmpQty, RepStr, , -1, -1)
                     bbb = util.STRT(bbb, config.xxPICEA, "")
                     bbb = util.STRT(bbb, xxZeroe, Symbol1)
                     ' The full barcode is Lot_number, then column 16, then the formatted quantity.
                     ' The two 1D fields leave the quantity out.
-                    Me.fpS.Cells(Temprowindex, asg.pos(FLD_BARCODE3, True, True)).Text = Lot_number & al출력사항외부제작(i)(16) & bbb
-                    Me.fpS.Cells(Temprowindex, asg.pos(FLD_BARCODE3_1D, True, True)).Text = Lot_number & al출력사항외부제작(i)(16)
-                    Me.fpS.Cells(Temprowindex, asg.pos(FLD_BARCODE3_1DD, True, True)).Text = al출력사항외부제작(i)(16)
+                    Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_BARCODE3, True, True)).Text = Lot_number & al출력사항외부제작(i)(16) & bbb
+                    Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_BARCODE3_1D, True, True)).Text = Lot_number & al출력사항외부제작(i)(16)
+                    Me.fpS.Cells(Temprowindex, fp외부제작유틸.pos(FLD_BARCODE3_1DD, True, True)).Text = al출력사항외부제작(i)(16)
                 End If
             Next
         Next

@@ -372,7 +372,7 @@ Partial Public Class Desk전자충전관리
     ''' Hovering over the question, the answer or the grid restarts the 30-second countdown, so the
     ''' list does not reload while the user is reading.
     ''' </summary>
-    Private Sub irr(ByVal a As Object, ByVal b As System.EventArgs) Handles tb답변.MouseHover, tb질문.MouseHover, fp.MouseHover
+    Private Sub tb질문_MouseHover(ByVal a As Object, ByVal b As System.EventArgs) Handles tb답변.MouseHover, tb질문.MouseHover, fp.MouseHover
         inh = VB.Now
     End Sub
 #End Region
