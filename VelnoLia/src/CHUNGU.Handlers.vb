@@ -24,10 +24,10 @@ Partial Public Class CHUNGU
     Private 인쇄창 As frmPRINT
     Private cbf As frmPRINT
     ''' <summary>
-    ''' 머리행테두리 borders header row 11 on the template; 묶음끝테두리 borders each row that closes a group.
+    ''' 머리행테두리 borders header row 11 on the template; cbo borders each row that closes a group.
     ''' </summary>
     Private 머리행테두리 As FarPoint.Win.ComplexBorder
-    Private 묶음끝테두리 As FarPoint.Win.ComplexBorder
+    Private cbo As FarPoint.Win.ComplexBorder
 
     Private Sub CHUNGU_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
@@ -173,7 +173,7 @@ Partial Public Class CHUNGU
             ' On the final row OrElse short-circuits, so the stale NEXT value is never compared;
             ' otherwise a change in the key ends the group.
             If iR = cbf.fpS.RowCount - 1 OrElse mGroup_CompareFieldCURR <> mGroup_CompareFieldNEXT Then
-                인쇄창.fp.Sheets(iSH).Cells(iRO, 1, iRO, 인쇄창.fp.Sheets(iSH).ColumnCount - 1).Border = 묶음끝테두리
+                인쇄창.fp.Sheets(iSH).Cells(iRO, 1, iRO, 인쇄창.fp.Sheets(iSH).ColumnCount - 1).Border = cbo
                 인쇄창.fp.Sheets(iSH).Cells(iRO, 인쇄창.fp.Sheets(iSH).ColumnCount - 1).Text = TRG(GroupSumCURR, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214612))
 
                 mGroup_CompareFieldCURR = mGroup_CompareFieldNEXT

@@ -373,7 +373,7 @@ Partial Public Class Desk서비스메신저
 
     End Sub
 
-    Private Sub ctm고객등급표시_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm고객등급표시.Click
+    Private Sub htx(ByVal a As Object, ByVal b As System.EventArgs) Handles ctm고객등급표시.Click
         ctm고객등급표시.Checked = Not ctm고객등급표시.Checked
 
     End Sub

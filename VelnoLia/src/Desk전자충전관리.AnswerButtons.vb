@@ -106,10 +106,10 @@ Partial Public Class Desk전자충전관리
                 답변업체정보 = util.NullToStr(.Item("ai"))  '답변업체정보
 
                 'To,From,횟수,고객이메일들(엮어서)
-                수신문자원문 = util.NullToStr(.Item("ms"))
+                ipd = util.NullToStr(.Item("ms"))
                 ' 현재주문.Decoding fills 현재주문 from the combined ms text. F충전결과답변 later reads 현재주문.충전수 from
                 ' this decoded state, so the reply template depends on this call running first.
-                현재주문.Decoding(수신문자원문)
+                현재주문.Decoding(ipd)
 
                 요청정보 = util.NullToStr(.Item("mq"))
                 ' A null cflw2 or cflw3 becomes a number through util.NullToNum before

@@ -55,10 +55,10 @@ Partial Public Class Desk전자충전관리
         If dtS.Rows.Count > 0 Then
             With dtS.Rows(0)
 
-                수신문자원문 = NullToStr(.Item("다구성"))
+                ipd = NullToStr(.Item("다구성"))
                 ' 다구성 is only decoded here. The re-encoded result goes into 충전정보, so 다구성 itself is
                 ' left as it was.
-                현재주문.Decoding(수신문자원문)
+                현재주문.Decoding(ipd)
 
                 ' A nonzero 충전기존 already in the data is kept; only a zero value is replaced from
                 ' JCHARGE.
@@ -137,9 +137,9 @@ Partial Public Class Desk전자충전관리
         Try
             Dim msn As COrderMsn
             do2.Fill(dt2)
-            수신문자원문 = NullToStr(dt2.Rows(0).Item("다구성"))
+            ipd = NullToStr(dt2.Rows(0).Item("다구성"))
             msn = New COrderMsn
-            msn.Decoding(수신문자원문)
+            msn.Decoding(ipd)
 
             ' Numeric items change only when drVAL gives more than zero, so hidenChange("VAT",
             ' "0") keeps the old VAT. PAPER and PaperYn always set both fields, even to zero.
@@ -180,8 +180,8 @@ Partial Public Class Desk전자충전관리
 
             End Select
 
-            수신문자원문 = msn.Encoding
-            dt2.Rows(0).Item("다구성") = 수신문자원문
+            ipd = msn.Encoding
+            dt2.Rows(0).Item("다구성") = ipd
             do2.Update(dt2)
             If iregister Then
                 F선택행읽기()
@@ -244,13 +244,13 @@ Partial Public Class Desk전자충전관리
             '마지막 칸에 직접 hiden change
             F선택행읽기()
             현재주문.고객코드 = drVAL(arg(0), True)
-            수신문자원문 = 현재주문.Encoding
+            ipd = 현재주문.Encoding
             ' Single quotes are doubled so each value stays inside its SQL literal; ibu is
             ' appended as a number.
             retbox = "update iMSN set 지번 = '" + Replace(지번, "'", "''") +
                 "', box = '" + Replace(chasu, "'", "''") +
                 "', VCODE = '" + Replace(custcode, "'", "''") +
-                "', 다구성 = '" + Replace(수신문자원문, "'", "''") +
+                "', 다구성 = '" + Replace(ipd, "'", "''") +
                 "' where 번호 = " & ibu    '주거래처 변경
             a = UtilWebService.NoneQryHome(retbox, "")
             ' The grid is queried again whatever NoneQryHome returned.

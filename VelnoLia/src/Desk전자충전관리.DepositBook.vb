@@ -214,8 +214,8 @@ Partial Public Class Desk전자충전관리
         End If
         cn.Close()
 
-        F최근번호저장("입금번호", 입금번호, False)
-        F최근번호저장("거래처코드", O회사거래처코드, True)
+        isv("입금번호", 입금번호, False)
+        isv("거래처코드", O회사거래처코드, True)
 
         ' Reports the outcome as the four-digit year of the order date, a hyphen and the new
         ' deposit number.

@@ -20,7 +20,7 @@ Partial Public Class Desk전자충전관리
     ''' Raw 수신문자 text read from the order row. The cancel handler overwrites it with the re-encoded
     ''' text it writes back.
     ''' </summary>
-    Dim 수신문자원문 As String
+    Dim ipd As String
     ''' <summary>
     ''' Decoded current order. Its fields are checked before cancelling or applying a deposit, but
     ''' changes are written to a fresh decode of the stored text.
@@ -78,21 +78,21 @@ Partial Public Class Desk전자충전관리
 
             ' If no row matches 현재주문순번, Rows(0) throws, and the empty Catch leaves the stored text
             ' unchanged.
-            수신문자원문 = NullToStr(edt.Rows(0)("수신문자"))
+            ipd = NullToStr(edt.Rows(0)("수신문자"))
 
             '  소스에서 필드 다시 씀. 
             inm = New COrderMsn
             ' Decoding the stored text, rather than reusing 현재주문, keeps whatever else the row holds
             ' now. Only deposit status, payer, date and amount are reset, with the amount set to
             ' 0.
-            inm.Decoding(수신문자원문)
+            inm.Decoding(ipd)
             inm.입금여부 = ""
             inm.예금주 = ""
             inm.입금일자 = ""
             inm.입금액 = 0
-            수신문자원문 = inm.Encoding
+            ipd = inm.Encoding
 
-            edt.Rows(0)("수신문자") = 수신문자원문
+            edt.Rows(0)("수신문자") = ipd
             espr.Update(edt)
             ' Runs only after a successful Update, because any exception jumps straight to the
             ' Catch.

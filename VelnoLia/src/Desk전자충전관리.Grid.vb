@@ -49,10 +49,10 @@ Partial Class Desk전자충전관리
                 ' restores the cursor on that Return.
                 Try
                     어댑터.Fill(테이블)
-                    수신문자원문 = util.NullToStr(테이블.Rows(0).Item("구비사항"))
+                    ipd = util.NullToStr(테이블.Rows(0).Item("구비사항"))
                     ' The stored text is decoded before one flag is changed and the whole is
                     ' re-encoded, so only the clicked column's flag is set below.
-                    현재주문.Decoding(수신문자원문)
+                    현재주문.Decoding(ipd)
                     Select Case 필드
                         Case fpS유틸.pos("처리제외여부", True, True)
                             ' A tick stores 제외 and records the current user as 제외자. Clearing the
@@ -72,8 +72,8 @@ Partial Class Desk전자충전관리
                     End Select
                     ' The re-encoded text replaces the 구비사항 column, and the adapter's
                     ' builder-generated UPDATE writes it back.
-                    수신문자원문 = 현재주문.Encoding()
-                    테이블.Rows(0).Item("구비사항") = 수신문자원문
+                    ipd = 현재주문.Encoding()
+                    테이블.Rows(0).Item("구비사항") = ipd
                     어댑터.Update(테이블)
                     F선택행읽기()
                 Catch ex As Exception

@@ -407,9 +407,9 @@ Partial Public Class Desk전자충전관리
                 If dt.Rows.Count > 0 Then
 
                     dr = dt.Rows(0)
-                    수신문자원문 = util.NullToStr(dr.Item("SMS"))
+                    ipd = util.NullToStr(dr.Item("SMS"))
 
-                    현재주문.Decoding(수신문자원문)
+                    현재주문.Decoding(ipd)
                     현재주문.예금주 = Me.fpS.Cells(i, fpS유틸.pos("실명", True, True)).Text
                     현재주문.입금일자4자리DOT = Me.fpS.Cells(i, fpS유틸.pos("입금일", True, True)).Text
                     현재주문.입금액 = CInt(util.drVAL(Me.fpS.Cells(i, fpS유틸.pos("입금액", True, True)).Text, True))

@@ -241,8 +241,8 @@ Partial Public Class Desk전자충전관리
         cnn.Close()
         ipv = "당일건 " & 현재주문.입금일자4자리DOT & "건에 대한 전산계산서작성을 완료 VAT번호=" & 현재주문.VAT
         ' Runs only after the connection is closed and the new number is in 현재주문.VAT. The number is
-        ' passed to F최근번호저장 under the key "VAT번호".
-        F최근번호저장("VAT번호", 현재주문.VAT, True)
+        ' passed to isv under the key "VAT번호".
+        isv("VAT번호", 현재주문.VAT, True)
         Return True
     End Function
 End Class

@@ -11,7 +11,7 @@ Partial Public Class Desk전자충전관리
 
     ''' <summary>
     ''' Fills one row of the fpS grid from the form's current record fields (답변at, 질문입력시간, 답변입력시간, iow,
-    ''' 답변am, 질문qid, 질문jid, 질문업체, 질문자, 답변업체정보, 수신문자원문, 요청정보, 결과정보, 시리얼번호) and from 현재주문, which is loaded from 수신문자원문
+    ''' 답변am, 질문qid, 질문jid, 질문업체, 질문자, 답변업체정보, ipd, 요청정보, 결과정보, 시리얼번호) and from 현재주문, which is loaded from ipd
     ''' partway through. Every column is found by header key through fpS유틸.pos, so the method does not
     ''' depend on column order. Colours are applied in layers: status, age, work type, keyword
     ''' matches in iow, then the paid and excluded states. Later layers override earlier ones on the
@@ -123,9 +123,9 @@ Partial Public Class Desk전자충전관리
         End If
         fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850796), True, True)).Text = iss()
 
-        ' Decoding(수신문자원문) loads 현재주문's fields. Every 현재주문 read below depends on this call coming
+        ' Decoding(ipd) loads 현재주문's fields. Every 현재주문 read below depends on this call coming
         ' first.
-        현재주문.Decoding(수신문자원문)
+        현재주문.Decoding(ipd)
         ' Each flag from 현재주문 becomes a checkbox value by comparing it with one marker string. Any
         ' other value, including empty, gives False.
         fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(850810), True, True)).Value = util.BooIF(현재주문.처리제외여부 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(850818), True, False)
@@ -182,7 +182,7 @@ Partial Public Class Desk전자충전관리
 
         fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851168), True, True)).Text = 현재주문순번
         fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851186), True, True)).Text = 질문자
-        fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851196), True, True)).Text = 수신문자원문
+        fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851196), True, True)).Text = ipd
         fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851214), True, True)).Text = 요청정보
         fpS.Cells(row, fpS유틸.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(851232), True, True)).Text = ""
 

@@ -187,7 +187,7 @@ Partial Public Class Desk전자충전관리
             질문업체 = util.NullToStr(row("AA17")) '상태 acording
             결과정보 = util.NullToStr(row("CUSTNAME"))
             답변업체정보 = util.NullToStr(row("OutDate"))
-            수신문자원문 = util.NullToStr(row("XrayDate"))
+            ipd = util.NullToStr(row("XrayDate"))
             답변자 = util.NullToStr(row("CUSTNO"))
             iow = util.NullToStr(row("AA03"))
             답변업체 = util.NullToStr(row("BK31"))
@@ -266,7 +266,7 @@ Partial Public Class Desk전자충전관리
 
             결과정보 = util.NullToStr(row("CUSTNAME"))
             답변업체정보 = util.NullToStr(row("OutDate"))
-            수신문자원문 = util.NullToStr(row("XrayDate"))
+            ipd = util.NullToStr(row("XrayDate"))
             답변자 = util.NullToStr(row("CUSTNO"))
             iow = util.NullToStr(row("AA03"))
             답변업체 = util.NullToStr(row("BK31"))

@@ -20,7 +20,7 @@ Partial Public Class Desk전자충전관리
     End Sub
     Private Sub F검색실행(ByVal a As Object, ByVal b As EventArgs)
     End Sub
-    Private Sub F최근번호저장(ByVal sKey As String, ByVal oValue As Object, ByVal is저장 As Boolean)
+    Private Sub isv(ByVal sKey As String, ByVal oValue As Object, ByVal is저장 As Boolean)
     End Sub
     Private Function isu() As Boolean
         Return False

@@ -334,8 +334,8 @@ Partial Public Class Desk전자충전관리
 
         ipw = "전자 세금계산서 처리가 완료 되었습니다. " & 현재주문.입금일자4자리DOT & " " & CStr(현재주문.SEQ)
 
-        ' F최근번호저장 is given the form name and the new invoice number.
-        F최근번호저장("Desk.전자충전관리", CStr(현재주문.SEQ), True)
+        ' isv is given the form name and the new invoice number.
+        isv("Desk.전자충전관리", CStr(현재주문.SEQ), True)
         ' True is returned even when the approval update failed, because the invoice itself was
         ' committed.
         Return True
