@@ -5,7 +5,7 @@ Partial Public Class BARCODE
     ' Column widths of the main and transaction grids, filled in by fpUTIL.F폭디자인.
     Dim 주폭목록() As Integer
     Dim 거래폭목록() As Integer
-    ' The branch choice, set to 1 or 2 in BARCODE.4.
+    ' The branch choice, set to 1 or 2 in BARCODE.GridSetup.
     Dim 지점선택구분 As Integer
     ' Layout of each barcode-2 format (rows, columns, margins, flags), edited on the barcode-2 tab.
     Dim a바코드2설정(4) As String

@@ -6,7 +6,7 @@ Partial Public Class CHUNGU
         InitializeComponent()
     End Sub
 
-    ' 출력_양식 (piece 4): the yearly rows read into bym and viewed through byo, the year range bys
+    ' 출력_양식 (CHUNGU.Print): the yearly rows read into bym and viewed through byo, the year range bys
     ' to byt, the merged item lines bzg to bzn, and the fields of the row being read.
     Private bym As DataTable
     Private byo As DataView
@@ -20,7 +20,7 @@ Partial Public Class CHUNGU
     Private cao, cap As String
     Private cbq As DataTable
 
-    ' F표준간결 (piece 6): the statement rows read into dt청구 and the totals taken from them.
+    ' F표준간결 (CHUNGU.Compact): the statement rows read into dt청구 and the totals taken from them.
     Private mConn As OleDb.OleDbConnection
     Private mAdapter As OleDb.OleDbDataAdapter
     Private dt청구 As DataTable

@@ -1,6 +1,6 @@
 Partial Public Class DeskTop
 
-    ' The recent-activity panel's state (DeskTop.9): the salesman and business number it was read for,
+    ' The recent-activity panel's state (DeskTop.Reception): the salesman and business number it was read for,
     ' the counts it shows, the contribution total and the messenger rows.
     Dim 선택사업번호 As String = ""
     Dim m영업자 As String = ""

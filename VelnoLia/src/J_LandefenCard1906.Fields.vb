@@ -1,29 +1,29 @@
 Partial Public Class J_LandefenCard1906
     Inherits System.Windows.Forms.Form
 
-    ' Upload (piece 7): the business number, its key and the collected period.
+    ' Upload (J_LandefenCard1906.Upload): the business number, its key and the collected period.
     Private mBizNo, mSaupjaId As String
     Private mXid As Integer
     Private mStartDate, mEndDate As String
     Private isUploadError, isKeepXmlFile As Boolean
 
-    ' Card list grid (piece 13).
+    ' Card list grid (J_LandefenCard1906.CardList).
     Private colMap As fp유틸
     Private seqNo, lastInputCol As Integer
     Private sumKind As String
     Private lockedColor, doneColor As System.Drawing.Color
 
-    ' Automatic slips (piece 20): the default customer and account, the row columns and counters.
+    ' Automatic slips (J_LandefenCard1906.PostRow): the default customer and account, the row columns and counters.
     Private 기본거래처코드, 기본계정코드, num제네릭4, num제네릭4_1 As Integer
     Private num제네릭4_2, 카드구분코드 As String
     Private gs_autono, gs_autoname, gs_guraename, gs_sigabunho, gs_gb, gs_gbname As Integer
     Private n전체건수, n처리건수 As Integer
     Private bln스킵, bln최초처리 As Boolean
 
-    ' Saved card-name choice (piece 5).
+    ' Saved card-name choice (J_LandefenCard1906.Accounts).
     Private zqs As String
 
-    ' Attachment file name of the card row being filled (piece 13).
+    ' Attachment file name of the card row being filled (J_LandefenCard1906.CardList).
     Private attachName As String
 
 End Class

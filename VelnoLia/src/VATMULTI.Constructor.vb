@@ -6,7 +6,7 @@ Partial Public Class VATMULTI
         InitializeComponent()
     End Sub
 
-    ' Fields of 그리드정의, 화면초기화 and the closing handler (piece 2).
+    ' Fields of 그리드정의, 화면초기화 and the closing handler (VATMULTI.Load).
     Private fpUtil, fpUtilDB As fp유틸
     Private comboCellType As New FarPoint.Win.Spread.CellType.ComboBoxCellType
     Private 복수거래처사원창 As GS_Selector

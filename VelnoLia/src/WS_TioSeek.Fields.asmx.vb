@@ -26,13 +26,13 @@ Partial Public Class WS_TioSeek
     Private idr_CD계산서자동, idr_CD부가세신고, idr_CD계약명칭_계산서, idr_CD취소계산서자동, xC복수공급자 As Integer
     Private drDB As Dr_Web
 
-    ' 거래처원장 (piece 8)
+    ' 거래처원장 (WS_TioSeek.VoucherSummary)
     Private Grid As Cfps
     Private gd As DataTable
     Private 전표입력종류, 감사지점 As Integer
     Private 기간From, 기간To As String
 
-    ' GetPrintHeader and the item columns (pieces 10 and 11)
+    ' GetPrintHeader and the item columns (WS_TioSeek.PrintHeader and WS_TioSeek.ItemRows)
     Private conn, oWeb As Dr_Web
     Private nSEQNO As Integer
     Private aPrtMap, arr품목출력필드 As Object(,)

@@ -7,7 +7,7 @@ Partial Module WS_Util1
   ''' opens its own connection from config.HostConnStr and closes it in a Finally block. The two
   ''' DB에러리포트 overloads insert one AllError row stamped with the current date, the HH:mm time and
   ''' config.VER_NO, and a failed insert is ignored without telling the caller. (Its F메신저처리, which
-  ''' builds one MEMOTABLE row from the Dr_Web company fields, stands in util.13.vb.)
+  ''' builds one MEMOTABLE row from the Dr_Web company fields, stands in util.Messenger.vb.)
   ''' </summary>
   Public Sub DB에러리포트(ByVal WEBID As String, ByVal ID As String, ByVal p에러 As String)
     Dim oCon As New OleDb.OleDbConnection(config.HostConnStr) : oCon.Open()

@@ -7,7 +7,7 @@ Partial Module config
     Public Const T44강제종료 As String = "강제종료" ' work-log menu label of a forced end
     Public Const LOCK As String = "1" ' the character of a permission string (xPassLevel) that grants its menu position (ChkPass)
     Public Const cXDB_Access As String = "ACCESS" ' config.XDB of an Access database
-    Public Const gcORA As String = "O" ' config.XDB of an Oracle database (as VatUtil.2 compares it)
+    Public Const gcORA As String = "O" ' config.XDB of an Oracle database (as VatUtil.ETaxQuery compares it)
     Public Const cs0Server As String = "0Server" ' cfg key: the database server address that F단축키초기화 resolves
     
     ' Members that the program's screens read from config and that no part declared (types from their uses).

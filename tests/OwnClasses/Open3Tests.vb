@@ -2,7 +2,7 @@ Imports VelnoLia
 
 ''' <summary>
 ''' The hold dialog of the POS (fmAsk보류저장), opened as clsPanme.doWait opens it for a slip with rows: its guards
-''' give the value with which its view and its Load run (Ask____.HiddenNames.vb).
+''' give the value with which its view and its Load run (fmAsk보류저장.HiddenNames.vb).
 ''' </summary>
 Public Class Open3Tests
 
