@@ -60,7 +60,7 @@ Public Class AskOrderID
     ''' Enter moves focus from the ID box to the password box, then to the OK button.
     ''' </summary>
     Private Sub tb주문아이디_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb주문아이디.KeyUp, tb주문암호.KeyUp
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Select Case sender.Name.ToString
                 Case "tb주문아이디" : tb주문암호.Focus()
                 Case "tb주문암호" : bt확인.Focus()
@@ -70,7 +70,7 @@ Public Class AskOrderID
     End Sub
 
     Private Sub tb대표거래처_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb대표거래처.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             e.Handled() = True
             repeatOK = False
             bt대표거래처_Click(sender, e)

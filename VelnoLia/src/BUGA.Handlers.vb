@@ -43,7 +43,7 @@ Partial Public Class BUGA
     End Sub
 
     Private Sub tb거래처_KeyUp(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
-        If b.KeyValue = 13 Then
+        If b.KeyValue = Keys.Enter Then
             ' A hidden control cannot take focus, so the dummy button is shown briefly to pull
             ' focus off the text box. is중복입력방지 is then cleared and bt거래처_Click is called directly, so Enter
             ' works like a lookup click.

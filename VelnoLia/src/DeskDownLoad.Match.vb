@@ -85,7 +85,7 @@ Partial Public Class DeskDownLoad
         ddr = fml.Find(ix)
         ' When no row has this 순서, the value is shown and nothing is saved.
         If ddr = -1 Then
-            Call MsgBox(ix, 64, "")
+            Call MsgBox(ix, MsgBoxStyle.Information, "")
             Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -370,7 +370,7 @@ Partial Public Class DeskDownLoad
             ddr = fml.Find(ar)
             ' When no row matches 순서, the grid still shows -1, but nothing is saved.
             If ddr = -1 Then
-                Call MsgBox(ar, 64, "")
+                Call MsgBox(ar, MsgBoxStyle.Information, "")
             Else
                 fml(ddr)("기록인") = -1
                 fmi.Update(fmk)

@@ -28,7 +28,7 @@ Partial Public Class Desk교육관리
     Private Sub tb거래처_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
         ' Key value 13 is Enter. The search flag is reset to false first, so a search started by
         ' Enter passes false to G_EDIT, while a later click on the button passes true.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             e.Handled = True
             거래처재검색 = false
             bt거래처_Click(sender, e)
@@ -482,7 +482,7 @@ Partial Public Class Desk교육관리
         End If
 
         ' 6 is vbYes.
-        If MsgBox(dt교육일정.Text & " 로 신규 추가합니다.",vbYesNo,"확인")=6 Then
+        If MsgBox(dt교육일정.Text & " 로 신규 추가합니다.",vbYesNo,"확인")=vbYes Then
             cnx = New OleDbConnection(config.HostConnStr)
             cnx.Open()
             cmd=cnx.CreateCommand

@@ -324,6 +324,6 @@ Partial Public Class Desk교육관리
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' Key value 13 is Enter, so pressing Enter in the search box runs the same search as the
         ' button.
-        If e.KeyValue = 13 Then bt검색_Click(sender, e)
+        If e.KeyValue = Keys.Enter Then bt검색_Click(sender, e)
     End Sub
 End Class

@@ -214,7 +214,7 @@ Public Class Desk클라우드백업
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' Key value 13 is Enter, so pressing it re-fetches the listing from the server and filters
         ' again.
-        If e.KeyValue = 13 Then bt검색_Click(sender, e)
+        If e.KeyValue = Keys.Enter Then bt검색_Click(sender, e)
     End Sub
 
     Private Sub bt다운로드_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt다운로드.Click

@@ -174,7 +174,7 @@ Public Class Desk클라우드백업통합
     End Sub
 
     Private Sub tb검색_KeyUP(ByVal a As Object, ByVal B As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        If B.KeyValue = 13 Then bt검색_Click(a, B)
+        If B.KeyValue = Keys.Enter Then bt검색_Click(a, B)
     End Sub
 
     Private Sub bt다운로드_Click(ByVal a As Object, ByVal B As System.EventArgs) Handles bt다운로드.Click

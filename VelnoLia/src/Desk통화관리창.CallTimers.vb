@@ -312,7 +312,7 @@ Partial Public Class Desk통화관리창
         Catch ex As Exception
             ' Query or conversion errors are shown in a message box and the earlier values stay in
             ' place.
-            Call MsgBox(ex.Message, 0, "- Q_vv_Con로그")
+            Call MsgBox(ex.Message, MsgBoxStyle.OkOnly, "- Q_vv_Con로그")
         End Try
 
     End Sub

@@ -971,7 +971,7 @@ Public Class GUR_HIS
 
     Private Sub tb검색_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' KeyValue 13 is Enter, which runs the same search as the button.
-        If e.KeyValue = 13 Then '엔터눌린경우
+        If e.KeyValue = Keys.Enter Then '엔터눌린경우
             bt검색_Click(sender, e)
         End If
     End Sub

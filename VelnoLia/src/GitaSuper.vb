@@ -1294,7 +1294,7 @@ Public Class GitaSuper
         F화면_다시만들기()
     End Sub
     Private Sub tb검색_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             Me.bt검색_Click(sender, e)
         End If
     End Sub

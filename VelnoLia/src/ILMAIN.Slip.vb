@@ -364,7 +364,7 @@ Partial Public Class ILMAIN
     Dim xCN As OleDbConnection
     ' Acts only on the Enter key (key value 13). A failed F저장 only triggers F다음줄이동(True, True), and
     ' loading continues after it.
-    If (UpDownNO.Value >= 1 Or UpDownNO.Value <= UpDownNO.Maximum) AndAlso e.KeyValue = 13 Then
+    If (UpDownNO.Value >= 1 Or UpDownNO.Value <= UpDownNO.Maximum) AndAlso e.KeyValue = Keys.Enter Then
       If m변경됨 Then
         If F일자확인(CTOD(mDate)) = False Then
           SIGN("마감일자가 자료가 있습니다...", 2, "해당일자로 변경후 입력을 하세요", True, False, True)

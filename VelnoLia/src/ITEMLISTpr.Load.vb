@@ -200,7 +200,7 @@ Partial Public Class ITEMLISTpr
     Private Sub tb거래처_KeyUp(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
 
         ' Key code 13 is Enter, which runs the same lookup as the button.
-        If b.KeyValue = 13 Then
+        If b.KeyValue = Keys.Enter Then
             b.Handled = True
             yje = False
             bt거래처_Click(a, b)

@@ -300,7 +300,7 @@ Partial Public Class ItemGet
             ' The whole chosen path is checked, not only the file name; a failed check ends the
             ' upload before anything is saved.
             If Not is영숫자밑줄대시only(tmpFORM.FileName) Then
-                MsgBox("한글평면영문업로드불가특수문자를제외한한글만가능합니다.", 0)
+                MsgBox("한글평면영문업로드불가특수문자를제외한한글만가능합니다.", MsgBoxStyle.OkOnly)
                 Exit Sub
             End If
             ' The folder is saved under this form's key and becomes the second choice on the next

@@ -181,7 +181,7 @@ Partial Public Class Main
 
             '업데이트 다운로드
             If uploadDelete Then
-                MsgBox(Protect.Str(2733338), 16, Protect.Str(2733532))
+                MsgBox(Protect.Str(2733338), MsgBoxStyle.Critical, Protect.Str(2733532))
                 tm_1sec.Enabled = True
                 Exit Sub
             End If
@@ -249,7 +249,7 @@ Partial Public Class Main
             xErrorCritical.발생Code = 0
             Select Case nCode
                 Case 1
-                    If MsgBox(xErrorCritical.에러메시지, MsgBoxStyle.YesNo, xErrorCritical.에러제목) = 6 Then
+                    If MsgBox(xErrorCritical.에러메시지, MsgBoxStyle.YesNo, xErrorCritical.에러제목) = MsgBoxResult.Yes Then
                         util.cfg(Protect.Str(2734020), 1)
                         cfgFITEM_STAR = 1
 
@@ -482,7 +482,7 @@ Partial Public Class Main
             Select Case MsgBox(x금일첫전자계산서수신체크결과 & Protect.Str(2735114), MsgBoxStyle.YesNoCancel, Protect.Str(2735190))
                 Case MsgBoxResult.Cancel
                     util.cfg(Protect.Str(2735220), Protect.Str(2735242))
-                    MsgBox(Protect.Str(2735248), 64, Protect.Str(2735360))
+                    MsgBox(Protect.Str(2735248), MsgBoxStyle.Information, Protect.Str(2735360))
                 Case MsgBoxResult.Yes
 
                     Dim tx As New eTaxPrn
@@ -661,7 +661,7 @@ Partial Public Class Main
                 If dt_QNA.Rows.Count = 0 Then
                     '전송할 글이 없다.
                 Else
-                    If MsgBox(Protect.Str(2736696), MsgBoxStyle.YesNo, Protect.Str(2736758) & dt_QNA.Rows(0)(Protect.Str(2736772))) = 6 Then
+                    If MsgBox(Protect.Str(2736696), MsgBoxStyle.YesNo, Protect.Str(2736758) & dt_QNA.Rows(0)(Protect.Str(2736772))) = MsgBoxResult.Yes Then
                         bToBeNext = True
                     End If
 
@@ -768,7 +768,7 @@ Partial Public Class Main
                                     Call Notify풍선알림(NotifyIcon1, Protect.Str(2737442), tempStr, 스케줄출력 & 스케줄출력_D1, 10000, True, ToolTipIcon.Info)
 
                                     If cfg숫자(Protect.Str(2737450), Protect.Str(2737472), "") = 0 Then
-                                        MsgBox(스케줄출력 & 스케줄출력_D1, 64, tempStr)
+                                        MsgBox(스케줄출력 & 스케줄출력_D1, MsgBoxStyle.Information, tempStr)
                                     End If
 
                                 End If

@@ -205,9 +205,9 @@ Public Class PAYROLL
         If ds1.Rows.Count = 0 Then
             cn1.Close()
             If WORK = "급여명세서" Then
-                MsgBox("월자료가 존재하지 않습니다", 16, mq년월)
+                MsgBox("월자료가 존재하지 않습니다", MsgBoxStyle.Critical, mq년월)
             Else
-                MsgBox("월자료가 존재하지 않습니다", 16, mq년월 & "-" & mq끝년월)
+                MsgBox("월자료가 존재하지 않습니다", MsgBoxStyle.Critical, mq년월 & "-" & mq끝년월)
             End If
             Exit Sub
 

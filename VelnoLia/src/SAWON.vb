@@ -1333,7 +1333,7 @@ Public Class SAWON
     End Sub
     Private Sub tb사원_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb사원.KeyUp
         ' Enter (key value 13) runs the search with the typed text instead of an empty name.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             b검색초기화 = False
             bt사원_Click(sender, e)
         End If

@@ -241,7 +241,7 @@ Public Class SERIAL
         ' Any key in the box sets the flag, so edited search text always starts again from the
         ' first row; Enter (13) also runs the search.
         aV_검색문자다음열은 = True
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             bt검색_Click(sender, e)
         End If
     End Sub

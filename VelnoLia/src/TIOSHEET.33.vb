@@ -47,7 +47,7 @@ Partial Public Class TIOSHEET
 
         ' Example: with cfgFARROW_MOV = 1, key code 38 gives mCheck = True and is handled like
         ' Return. With any other setting, only Return gets through.
-        mCheck = (config.cfgFARROW_MOV = 1) And (e.KeyCode = 38 Or e.KeyCode = 40)
+        mCheck = (config.cfgFARROW_MOV = 1) And (e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down)
         If e.KeyCode = Keys.Return Or mCheck = True Then
             Dim mCurCol As Int32
             mCurCol = fpS.ActiveColumnIndex

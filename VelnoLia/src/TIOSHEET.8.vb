@@ -309,7 +309,7 @@ Partial Public Class TIOSHEET
             If UpDownNO.Value >= 99999 Then
                 MsgBox(systemOK(32560))
             End If
-            If (UpDownNO.Value >= 1 Or UpDownNO.Value <= 99999) AndAlso e.KeyValue = 13 AndAlso (UpDownNO.Value >= 1 Or UpDownNO.Value <= 99999) Then
+            If (UpDownNO.Value >= 1 Or UpDownNO.Value <= 99999) AndAlso e.KeyValue = Keys.Enter AndAlso (UpDownNO.Value >= 1 Or UpDownNO.Value <= 99999) Then
                 aohv(sender, e)
             End If
         End If

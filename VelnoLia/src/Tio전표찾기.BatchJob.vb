@@ -39,13 +39,13 @@ Partial Public Class Tio전표찾기
         Next
 
         If jarr.Count = 0 Then
-            MsgBox("처리대상이 없습니다.", 16, "대상 확인!")
+            MsgBox("처리대상이 없습니다.", MsgBoxStyle.Critical, "대상 확인!")
             Exit Sub
         End If
 
         ' A job code of 0 means no job was chosen, and nothing may be written with it.
         If a = 0 Then
-            MsgBox("처리할 업무가 선택되지 않았습니다", 16, "업무 확인")
+            MsgBox("처리할 업무가 선택되지 않았습니다", MsgBoxStyle.Critical, "업무 확인")
             Exit Sub
         End If
 
@@ -95,7 +95,7 @@ Partial Public Class Tio전표찾기
                             ' For states 17 and 18, a negative util.ASCAN result for a in
                             ' config.OUTARR stops the batch.
                             If util.ASCAN(config.OUTARR, a) < 0 Then
-                                MsgBox("전송구간 처리부서가 아니면 처리요청 불가", 16, "경고" & 순번)
+                                MsgBox("전송구간 처리부서가 아니면 처리요청 불가", MsgBoxStyle.Critical, "경고" & 순번)
                                 Exit Sub
                             End If
                         Case 19
@@ -104,7 +104,7 @@ Partial Public Class Tio전표찾기
                                 상대전표 = 하회선
                             Else
                                 If util.ASCAN(config.OUTARR, a) < 0 Then
-                                    MsgBox("전송구간 처리부서가 아니면 처리요청 불가", 16, "경고" & 순번)
+                                    MsgBox("전송구간 처리부서가 아니면 처리요청 불가", MsgBoxStyle.Critical, "경고" & 순번)
                                     Exit Sub
                                 End If
                             End If
@@ -115,7 +115,7 @@ Partial Public Class Tio전표찾기
 
                         ' Any other 진행상태 stops the batch.
                         Case Else
-                            MsgBox("처리대상자료는 장비(전송)처리 점검시점이 아닙니다", 16, "상태확인 (" & 순번)
+                            MsgBox("처리대상자료는 장비(전송)처리 점검시점이 아닙니다", MsgBoxStyle.Critical, "상태확인 (" & 순번)
                             Exit Sub
                     End Select
 

@@ -26,7 +26,7 @@ Partial Public Class Tio전표찾기
                 mJung.Add(mJunNo)
             End If
         Next
-        If mJung.Count = 0 Then MsgBox(fc_전표를선택하세요, 16, fc_계정일괄변경) : Exit Sub
+        If mJung.Count = 0 Then MsgBox(fc_전표를선택하세요, MsgBoxStyle.Critical, fc_계정일괄변경) : Exit Sub
         If MsgBox(fc_다음_건의전표명을 & mJung.Count & fC_건 & mJunTitle & fc_의계정을 & mCmd & fc_하시겠습니까, MsgBoxStyle.YesNo, fc_확인) = MsgBoxResult.No Then Exit Sub
         Dim mFrom As Integer
         Dim mCodeYN As String = util.drLEFT(mCmd, 4)
@@ -142,7 +142,7 @@ Partial Public Class Tio전표찾기
                 Sqlcondi외부 = Sqlcondi외부 & fc_and_소스 & mDongan & fC_번 & mBun & fc_조건연결
             End If
         Next
-        If Sqlcondi외부 = "" Then MsgBox(fC_전기할자료가없습니다_전기를중단합니다, 16, fc_출고대장보기) : Exit Sub
+        If Sqlcondi외부 = "" Then MsgBox(fC_전기할자료가없습니다_전기를중단합니다, MsgBoxStyle.Critical, fc_출고대장보기) : Exit Sub
 
         Sqlcondi외부 = fc_where & util.SUBS(Sqlcondi외부, 1, Sqlcondi외부.Length - 3) & ")"
 

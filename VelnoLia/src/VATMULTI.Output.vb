@@ -181,7 +181,7 @@ Partial Public Class VATMULTI
                 util.SIGN("공급자 회사명이없습니다", 2, "인증 Error", True, False, True) : Exit Sub
             End If
             If util.EmailAddressCheck(VatUtil.sv공급자대체("OUR_EMAIL", "", "", False, 0), False) = False Then
-                If MsgBox("공급자 이메일주소가 세금계산서 Email주소가 아닙니다. 계속 진행하시겠습니까?", 4, VatUtil.sv공급자대체("회사명", "", "", False, 0)) = MsgBoxResult.No Then
+                If MsgBox("공급자 이메일주소가 세금계산서 Email주소가 아닙니다. 계속 진행하시겠습니까?", MsgBoxStyle.YesNo, VatUtil.sv공급자대체("회사명", "", "", False, 0)) = MsgBoxResult.No Then
                     Exit Sub
                 End If
             End If
@@ -202,7 +202,7 @@ Partial Public Class VATMULTI
                 II2 = CInt(util.drVAL(FpsDB.Cells(i, fput.pos("발행번호", True, True)).Text, True))
                 If sCU2.Trim.Length < 12 Then util.SIGN("발행처의 사업자번호가 없습니다. 발행번호 " & CStr(II2 + 1), 2, "발행 Error", True, False, True) : Exit Sub
                 If sCU = sCU2 Then
-                    If MsgBox("발행처[" & CStr(II2 + 1) & "]가 공급자측 사업자번호와 같습니다. 계속 진행하시겠습니까?", 4, sCU) = MsgBoxResult.No Then
+                    If MsgBox("발행처[" & CStr(II2 + 1) & "]가 공급자측 사업자번호와 같습니다. 계속 진행하시겠습니까?", MsgBoxStyle.YesNo, sCU) = MsgBoxResult.No Then
                         Exit Sub
                     End If
                 End If

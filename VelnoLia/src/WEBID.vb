@@ -308,7 +308,7 @@ Public Class WEBID
         Call WebID조회5(tb검색.Text)
     End Sub
     Private Sub tb검색_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             e.Handled = True
             Call WebID조회5(tb검색.Text)
         End If

@@ -160,7 +160,7 @@ Partial Public Class XORDER
     ''' KeyValue 13 is Enter, which runs the same search as the search button.
     ''' </summary>
     Private Sub tb검색_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
-        If e.KeyValue = 13 Then bt검색_Click(sender, e)
+        If e.KeyValue = Keys.Enter Then bt검색_Click(sender, e)
     End Sub
     Private Sub bt종료_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt종료.Click
         ' When the button reads 복구, it re-enables the edit buttons, the search group and the grid

@@ -389,7 +389,7 @@ Public Class XORDERedit
     Private Sub tb거래처_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb거래처.KeyUp
         ' KeyValue 13 is Enter. It triggers the same lookup as the button, with 거래처AUTO set to
         ' False.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             e.Handled = True
             거래처AUTO = False
             bt거래처_Click(sender, e)
@@ -397,7 +397,7 @@ Public Class XORDERedit
     End Sub
 
     Private Sub tb사원_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb사원.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             e.Handled = True
             사원AUTO = False
             bt사원_Click(sender, e)
@@ -449,7 +449,7 @@ Public Class XORDERedit
     End Sub
 
     Private Sub tb품명_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb품명.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             e.Handled = True
             ' When the spec box is enabled, Enter moves to it first, and Enter in the spec box
             ' then runs the lookup.
@@ -463,7 +463,7 @@ Public Class XORDERedit
     End Sub
 
     Private Sub tb규격_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb규격.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             e.Handled = True
             품목AUTO = False
             bt품목선택_Click(sender, e)

@@ -345,7 +345,7 @@ Inherits System.Windows.Forms.Form
     End Sub
     Private Sub A라인찾기키(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' KeyValue 13 is Enter, so pressing Enter in the search box runs the search.
-        If b.KeyValue = 13 Then b.Handled = True : A라인찾기(a, b)
+        If b.KeyValue = Keys.Enter Then b.Handled = True : A라인찾기(a, b)
     End Sub
     Private Sub A종료(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
         Me.Close()

@@ -419,22 +419,22 @@ Public Class frmEMAIL
         End If
         If ck사용자SMTP.Checked Then
             If txtHost.Text.ToString.Trim = "" Then
-                MsgBox("사용자 SmtpServer가 설청되지 않았습니다.", 0, Nothing)
+                MsgBox("사용자 SmtpServer가 설청되지 않았습니다.", MsgBoxStyle.OkOnly, Nothing)
                 CobHost.Select()
                 Return
             End If
             If txtID.Text.ToString.Trim = "" Then
-                MsgBox("사용자 SmtpServer ID가 설청되지 않았습니다.", 0, Nothing)
+                MsgBox("사용자 SmtpServer ID가 설청되지 않았습니다.", MsgBoxStyle.OkOnly, Nothing)
                 txtID.Select()
                 Return
             End If
             If txtPort.Text.ToString.Trim = "" Then
-                MsgBox("사용자 SmtpServer Port번호가 설청되지 않았습니다.", 0, Nothing)
+                MsgBox("사용자 SmtpServer Port번호가 설청되지 않았습니다.", MsgBoxStyle.OkOnly, Nothing)
                 txtPort.Select()
                 Return
             End If
             If txtPWD.Text.ToString.Trim = "" Then
-                MsgBox("사용자 SmtpServer 비밀번호가 설청되지 않았습니다.", 0, Nothing)
+                MsgBox("사용자 SmtpServer 비밀번호가 설청되지 않았습니다.", MsgBoxStyle.OkOnly, Nothing)
                 txtPWD.Select()
                 Return
             End If

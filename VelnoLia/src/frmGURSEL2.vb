@@ -247,7 +247,7 @@ Public Class frmGURSEL2
     End Sub
 
     Private Sub lv계정_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             bt확인_Click(sender, e)
         End If
     End Sub

@@ -334,7 +334,7 @@ Partial Public Class frmPRINT
 
     Private Sub ev검색_keyup(ByVal s1 As System.Object, ByVal e1 As System.Windows.Forms.KeyEventArgs) Handles tb검색.KeyUp
         ' Key value 13 is Enter, so pressing Enter in the box runs the same search as the button.
-        If e1.KeyValue = 13 Then
+        If e1.KeyValue = Keys.Enter Then
             ev검색(s1, e1)
         End If
     End Sub
