@@ -163,7 +163,7 @@ Partial Public Class ILMAIN
                     t = 0
                 Else
                     ' t is the tag amount as a percent of k; ame 100 and k 1000 give 10.
-                    t = ame / k * CLng(100)
+                    t = ame / k * 100
                 End If
 
                 fpS.Cells(L2(a), f2.pos("상품계정코드", True, True)).Text = TRA(c, xxPICEA)

@@ -119,7 +119,7 @@ Public Class PartChange
             End With
         Next
         ' A code of 0 makes bt품목불러오기 refuse until a category is picked.
-        lb대분류코드.Text = CInt(0)
+        lb대분류코드.Text = 0
         lb대분류명.Text = ""
     End Sub
 

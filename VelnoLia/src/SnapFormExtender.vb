@@ -16,7 +16,7 @@ Implements IExtenderProvider, ISupportInitialize
  ''' </summary>
  Public Sub New(ByVal container As IContainer)
   Me.New()
-  container.Add(DirectCast(Me, IComponent))
+  container.Add(Me)
  End Sub
 
  Public Sub New()

@@ -303,7 +303,7 @@ Partial Public Class XBROW
             MsgBox("")
             Exit Sub
         End If
-        tbCurrentPageNum.Text = CStr("1")
+        tbCurrentPageNum.Text = "1"
         atgt = 1
         ItemForm()
         DataLoad(False)
