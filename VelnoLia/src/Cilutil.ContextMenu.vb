@@ -1,6 +1,6 @@
 Partial Public Class Cilutil
     ''' <summary>
-    ''' The shared work of TIOSHEET's context-menu items (aojo, ctm승인_Click): the sender's Name
+    ''' The shared work of TIOSHEET's context-menu items (ctmWORK_Click, ctm승인_Click): the sender's Name
     ''' picks the action. The lookups open the same screens ILMAIN's menu items of the same names
     ''' open, for the slip's customer (mCust), its substitute customer (mCust2) or the item code
     ''' of the active row. Names with no known action here (the approvals, SMS, notes, yearly

@@ -85,16 +85,16 @@ Partial Public Class TIOSHEET
             is단가슬래시 = False
             ' Written on every path that reaches here, including the unchanged slash case.
             fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351092), True, True)).Text = mDan
-            ' The lock is checked again after writing. A locked row finishes set entry if aoeq is
+            ' The lock is checked again after writing. A locked row finishes set entry if is셋트판매처리 is
             ' set and otherwise stays put, instead of moving the cursor.
             If VIP잠금(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351102), True, True)) Then
-                If aoeq Then
+                If is셋트판매처리 Then
                     Go셋트처리작업완료()
                 End If
                 Exit Sub
             End If
 
-            Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351112), True, True))
+            Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351112), True, True))
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Partial Public Class TIOSHEET
                 If iCode = 0 Then
                     ' A row with code 0 gets no conversion; the cursor is moved and nothing is
                     ' written.
-                    Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351164), True, True))
+                    Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351164), True, True))
                     Exit Sub
                 ElseIf iCode = 96 Then
                     ' Code 96 treats the typed figure as an amount, formats it with xxPICVAT into
@@ -130,7 +130,7 @@ Partial Public Class TIOSHEET
                     fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351172), True, True)).Text = _
                         TRG(mDan, xxPICVAT, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351182)).TrimStart()
                     Call GF_DISP(iRow, True, True)
-                    Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351188), True, True))
+                    Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351188), True, True))
                     Exit Sub
                 End If
             End If
@@ -284,7 +284,7 @@ Partial Public Class TIOSHEET
         ' Otherwise set entry is finished or the next row is taken, and nothing more is written.
         If VIP잠금(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351420), True, True)) = False And cfgFWORK <> 38 Then
         Else
-            If aoeq Then
+            If is셋트판매처리 Then
                 Call Go셋트처리작업완료()
             Else
                 Call GoNextRow(False, False)
@@ -294,7 +294,7 @@ Partial Public Class TIOSHEET
         ' Rewrites sBuf into this column after any of the mode changes above.
         fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351428), True, True)).Text = sBuf
         Call GF_DISP(iRow, True, True)
-        Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351436), True, True))
+        Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351436), True, True))
     End Sub
 
     ''' <summary>
@@ -317,15 +317,15 @@ Partial Public Class TIOSHEET
         End If
     End Sub
     ''' <summary>
-    ''' After the copy, setting 38 moves the cursor within the row, aoeq finishes set entry, and
+    ''' After the copy, setting 38 moves the cursor within the row, is셋트판매처리 finishes set entry, and
     ''' otherwise the next row is taken.
     ''' </summary>
     Private Sub Power공급가액EX()
         Dim iRow As Integer = fpS.ActiveRowIndex
         Power공급가액()
         If cfgFWORK = 38 Then
-            Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351502), True, True))
-        ElseIf aoeq Then
+            Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351502), True, True))
+        ElseIf is셋트판매처리 Then
             Call Go셋트처리작업완료()
         Else
             GoNextRow(False, False)
@@ -349,7 +349,7 @@ Partial Public Class TIOSHEET
         ' Defaults are filled only on a locked row or under setting 38. Otherwise the cursor moves
         ' and the chain stops here, so 지판처리 and Power명칭 do not run.
         If VIP잠금(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351562), True, True)) = False And cfgFWORK <> 38 Then
-            Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351570), True, True))
+            Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351570), True, True))
             Exit Sub
         End If
         If aodt = True Then Exit Sub
@@ -402,7 +402,7 @@ Partial Public Class TIOSHEET
             Dim sJcod As String = fpS.Cells(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351664), True, True)).Text
 
             If VIP잠금(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351678), True, True)) = False And cfgFWORK <> 38 Then
-                Call aokl(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351692), True, True))
+                Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351692), True, True))
                 Exit Sub
             End If
 

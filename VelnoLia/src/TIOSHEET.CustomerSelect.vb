@@ -14,7 +14,7 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' Runs after a customer is picked. The customer passes a fixed-customer rule and a class
-    ''' check, then takes a slip number through aoic when the kind allows. Duplicates for the day
+    ''' check, then takes a slip number through F거래처라벨표시 when the kind allows. Duplicates for the day
     ''' are offered as continue, cancel or open the existing slip. Control ends either on the 지판
     ''' field or in EditMode, and conn2 is shared by every step.
     ''' </summary>
@@ -86,7 +86,7 @@ Partial Public Class TIOSHEET
             GoTo 중복체크추림
         End If
 
-        Call aoic(conn2)
+        Call F거래처라벨표시(conn2)
         ' Passed to EditMode as its third argument.
         someflag = True '전표번호를 NEW로 받았는가..@
 
@@ -172,25 +172,25 @@ Partial Public Class TIOSHEET
                             Exit Sub
                         Else
                             conn2.Close()
-                            Dim sw2 As Boolean = aohx(True, False)
-                            ' When aohx returns False, aogr is invoked as an event handler with a
+                            Dim sw2 As Boolean = F전표열기(True, False)
+                            ' When F전표열기 returns False, cb입력구분_SelectedIndexChanged is invoked as an event handler with a
                             ' fresh sender and args.
                             If sw2 = False Then          '06.23(금)
-                                Call aogr(New System.Object, New System.EventArgs)
+                                Call cb입력구분_SelectedIndexChanged(New System.Object, New System.EventArgs)
                             End If
 
-                            Call aohz()
+                            Call F합계줄표시()
                             Cursor = Cursors.Arrow
 
-                            ' Only choice 3 goes on to aojt, and only while bt입출금 is enabled.
+                            ' Only choice 3 goes on to bt입출금_Click, and only while bt입출금 is enabled.
                             ' Kinds 1, 3, 22 and 2, 4, 23 both call it; other kinds skip it.
                             If twice = 3 Then          '07.12(목) twice=4 의 다음단계
                                 If bt입출금.Enabled Then
                                     Select Case InWorkKind
                                         Case 1, 3, 22
-                                            Call aojt(New System.Object, New System.EventArgs)
+                                            Call bt입출금_Click(New System.Object, New System.EventArgs)
                                         Case 2, 4, 23
-                                            Call aojt(New System.Object, New System.EventArgs)
+                                            Call bt입출금_Click(New System.Object, New System.EventArgs)
 
                                     End Select
                                 End If

@@ -4,14 +4,14 @@ Partial Public Class TIOSHEET
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Set only while UpDownNO is put back to mJunNo on Cancel, so aogo ignores the ValueChanged
+    ''' Set only while UpDownNO is put back to mJunNo on Cancel, so UpDownNO_ValueChanged ignores the ValueChanged
     ''' raised by that reset.
     ''' </summary>
-    Private aodi As Boolean '전표번호
+    Private is전표번호복원중 As Boolean '전표번호
     ''' <summary>
-    ''' Set true each time aogm replaces the chosen date with config.x가상시계.
+    ''' Set true each time dt날짜_ValueChanged replaces the chosen date with config.x가상시계.
     ''' </summary>
-    Private aoeo As Boolean '입력일자
+    Private is가상시계날짜 As Boolean '입력일자
 
     ''' <summary>
     ''' Steps run in order and later ones can overwrite earlier ones, so the labels set for slip
@@ -99,61 +99,61 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' The active cell is restored first. The date is then reset to config.x가상시계, which raises
-    ''' ValueChanged and runs aogm if the value actually changes.
+    ''' ValueChanged and runs dt날짜_ValueChanged if the value actually changes.
     ''' </summary>
-    Private Sub aogh(sender As System.Object, e As System.EventArgs) Handles bt거래일자.Click
+    Private Sub bt거래일자_Click(sender As System.Object, e As System.EventArgs) Handles bt거래일자.Click
         F셀내용복구()
         dt날짜.Value = config.x가상시계
     End Sub
 
-    Private Sub aogi(sender As System.Object, e As System.EventArgs) Handles dt날짜.GotFocus
+    Private Sub dt날짜_GotFocus(sender As System.Object, e As System.EventArgs) Handles dt날짜.GotFocus
         F셀내용복구()
     End Sub
 
-    Private Sub aogj(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dt날짜.KeyDown
-        ' Enter runs the same aoif(False) call that aogm makes after loading a date.
-        If e.KeyCode = Keys.Enter Then aoif(False)
+    Private Sub dt날짜_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dt날짜.KeyDown
+        ' Enter runs the same F신규전표준비(False) call that dt날짜_ValueChanged makes after loading a date.
+        If e.KeyCode = Keys.Enter Then F신규전표준비(False)
     End Sub
 
-    Private Sub aogk(sender As System.Object, e As System.EventArgs) Handles Fp달력.SizeChanged
+    Private Sub Fp달력_SizeChanged(sender As System.Object, e As System.EventArgs) Handles Fp달력.SizeChanged
         '달력의사이즈가 변경되었을때 달력폰트크기 재조정.
-        If aoes Is Nothing Then Exit Sub
-        aoes.F달력SizeChanged()
+        If m폼달력 Is Nothing Then Exit Sub
+        m폼달력.F달력SizeChanged()
     End Sub
 
     ''' <summary>
-    ''' The clicked cell's date is checked with aoia. If rejected, the calendar is redrawn at the
+    ''' The clicked cell's date is checked with F날짜규칙점검. If rejected, the calendar is redrawn at the
     ''' picker's current date. If accepted, the calendar's date event flag is set and the date goes
-    ''' to aomp.
+    ''' to F날짜이동.
     ''' </summary>
-    Private Sub aogl(sender As System.Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp달력.CellClick
+    Private Sub Fp달력_CellClick(sender As System.Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles Fp달력.CellClick
         Dim 선택날짜 As Date
         Dim 열 As Integer
         Dim 행 As Integer
         F셀내용복구()
         행 = e.Row
         열 = e.Column
-        선택날짜 = util.CTOD(aoes.a날짜(행, 열))
-        If aoia(선택날짜) = False Then
-            aoes.F달력표시(dt날짜.Value, True, False)
+        선택날짜 = util.CTOD(m폼달력.a날짜(행, 열))
+        If F날짜규칙점검(선택날짜) = False Then
+            m폼달력.F달력표시(dt날짜.Value, True, False)
         Else
-            aoes.is날짜이벤트금지 = True
-            aomp(선택날짜)
+            m폼달력.is날짜이벤트금지 = True
+            F날짜이동(선택날짜)
         End If
     End Sub
 
-    Private Sub aogm(sender As System.Object, e As System.EventArgs) Handles dt날짜.ValueChanged
-        If aodp = True Then Exit Sub '두번들어오는것을 방지.
-        aodp = True
-        ' When aoia rejects the date of the slip being shown, a notice appears and the edits are
+    Private Sub dt날짜_ValueChanged(sender As System.Object, e As System.EventArgs) Handles dt날짜.ValueChanged
+        If is날짜설정중 = True Then Exit Sub '두번들어오는것을 방지.
+        is날짜설정중 = True
+        ' When F날짜규칙점검 rejects the date of the slip being shown, a notice appears and the edits are
         ' dropped rather than saved.
-        If mUpdate = True AndAlso aoia(util.CTOD(mDate)) = False Then
+        If mUpdate = True AndAlso F날짜규칙점검(util.CTOD(mDate)) = False Then
             util.SIGN(31190, 2, "", True, False, True)
             mUpdate = False
         End If
 
         ' The prompt appears only when the config number is 1. Yes falls through to the save, No
-        ' discards the edits, and Cancel restores the date from mDate while aodp is still true, so
+        ' discards the edits, and Cancel restores the date from mDate while is날짜설정중 is still true, so
         ' the nested ValueChanged returns at once.
         If mUpdate = True AndAlso util.cfg숫자(31459, 31485, "") = 1 Then
             Select Case MsgBox(systemOK(31491), MsgBoxStyle.YesNoCancel, "")
@@ -163,9 +163,9 @@ Partial Public Class TIOSHEET
                 Case Else
                     MainUt.F작업로그기록(31537, 31614, False, "", 0, "")
                     dt날짜.Value = util.CTOD(util.YEAR4(mDate))
-                    aoes.F달력표시(dt날짜.Value, False, False)
+                    m폼달력.F달력표시(dt날짜.Value, False, False)
                     GoNextRow(True, True)
-                    aodp = False '여러번 들어오는것을 방지.
+                    is날짜설정중 = False '여러번 들어오는것을 방지.
                     Exit Sub
             End Select
         End If
@@ -178,7 +178,7 @@ Partial Public Class TIOSHEET
                 MainUt.F작업로그기록(31624, 31701, False, "", 0, "")
                 util.SIGN(31760, 2, "", True, False, True)
                 dt날짜.Value = config.x가상시계
-                aoeo = True
+                is가상시계날짜 = True
             End If
             Dim cn2 As New OleDbConnection(config.ConnStr)
             cn2.Open()
@@ -192,32 +192,32 @@ Partial Public Class TIOSHEET
                     MainUt.F작업로그기록(31845, 31921, False, "", 0, "")
                     MsgBox(systemOK(31678) & util.DTOC4(dt날짜.Value, False) & systemOK(31927), MsgBoxStyle.Critical, systemOK(31983) & util.drLEFT(util.DTOC(dt날짜.Value, False, 0), 2))
                     dt날짜.Value = config.x가상시계
-                    aoeo = True
+                    is가상시계날짜 = True
                 End If
             End If
-            ' If aoib fails, the date falls back to the clock, and the calendar redraw and aoif
+            ' If aoib fails, the date falls back to the clock, and the calendar redraw and F신규전표준비
             ' still run with that date.
             If aoib(cn2, True) = False Then
                 dt날짜.Value = config.x가상시계
-                aoeo = True
+                is가상시계날짜 = True
             End If
             cn2.Close()
-            aoes.F달력표시(dt날짜.Value, False, False)
+            m폼달력.F달력표시(dt날짜.Value, False, False)
             ' mDate is written only after every check, so it holds the date actually shown.
             mDate = util.DTOC(dt날짜.Value, False, 0)
-            aoif(False)
+            F신규전표준비(False)
         Else
             MainUt.F작업로그기록(32001, 32070, False, "", 0, "")
             dt날짜.Value = util.CTOD(util.YEAR4(mDate))
-            aoes.F달력표시(dt날짜.Value, False, False)
+            m폼달력.F달력표시(dt날짜.Value, False, False)
             GoNextRow(True, True)
         End If
-        aodp = False '여러번 들어오는것을 방지.
+        is날짜설정중 = False '여러번 들어오는것을 방지.
     End Sub
 
     ''' <summary>
     ''' Copies the active row's product code, quantity, box, total and unit price cells into row
-    ''' aojw(행) at other columns, then redisplays with GF_DISP. Every focus and change handler on
+    ''' F논리행둘째줄(행) at other columns, then redisplays with GF_DISP. Every focus and change handler on
     ''' this form calls it first.
     ''' </summary>
     Public Sub F셀내용복구()
@@ -240,25 +240,25 @@ Partial Public Class TIOSHEET
         ' For a product code of 0 or less, quantity and box are not copied, but total and unit
         ' price always are.
         If 상품코드 > 0 Then
-            fpS.Cells(aojw(행), f.pos(32199, True, True)).Text = 수량
-            fpS.Cells(aojw(행), f.pos(32213, True, True)).Text = 구성박스
+            fpS.Cells(F논리행둘째줄(행), f.pos(32199, True, True)).Text = 수량
+            fpS.Cells(F논리행둘째줄(행), f.pos(32213, True, True)).Text = 구성박스
         End If
-        fpS.Cells(aojw(행), f.pos(32227, True, True)).Text = 합계금액
-        fpS.Cells(aojw(행), f.pos(32241, True, True)).Text = 단가
+        fpS.Cells(F논리행둘째줄(행), f.pos(32227, True, True)).Text = 합계금액
+        fpS.Cells(F논리행둘째줄(행), f.pos(32241, True, True)).Text = 단가
         GF_DISP(행, True, True)
     End Sub
 
-    Private Sub aogn(sender As System.Object, e As System.EventArgs) Handles UpDownNO.GotFocus
+    Private Sub UpDownNO_GotFocus(sender As System.Object, e As System.EventArgs) Handles UpDownNO.GotFocus
         F셀내용복구() '셀내용복귀.
     End Sub
 
     ''' <summary>
-    ''' Same order as aogm: guard, aoia check, optional prompt, then save. After a successful save,
-    ''' mJunNo takes the new number and aogf loads it on a fresh connection.
+    ''' Same order as dt날짜_ValueChanged: guard, F날짜규칙점검 check, optional prompt, then save. After a successful save,
+    ''' mJunNo takes the new number and F빈전표초기화 loads it on a fresh connection.
     ''' </summary>
-    Private Sub aogo(sender As System.Object, e As System.EventArgs) Handles UpDownNO.ValueChanged
-        If aodi = True Then Exit Sub '두번들어오는것을 방지.
-        If mUpdate = True AndAlso aoia(util.CTOD(mDate)) = False Then
+    Private Sub UpDownNO_ValueChanged(sender As System.Object, e As System.EventArgs) Handles UpDownNO.ValueChanged
+        If is전표번호복원중 = True Then Exit Sub '두번들어오는것을 방지.
+        If mUpdate = True AndAlso F날짜규칙점검(util.CTOD(mDate)) = False Then
             util.SIGN(32295, 2, "", True, False, True)
             mUpdate = False
         End If
@@ -269,11 +269,11 @@ Partial Public Class TIOSHEET
                 Case MsgBoxResult.No
                     mUpdate = False
                 Case Else
-                    aodi = True '여러번 들어오는것을 방지.
+                    is전표번호복원중 = True '여러번 들어오는것을 방지.
                     UpDownNO.Value = mJunNo
                     UpDownNO.Text = mJunNo
                     GoNextRow(True, True)
-                    aodi = False
+                    is전표번호복원중 = False
                     Exit Sub
             End Select
         End If
@@ -287,39 +287,39 @@ Partial Public Class TIOSHEET
             mJunNo = UpDownNO.Value
             Dim cn2 As New OleDbConnection(config.ConnStr)
             cn2.Open()
-            aogf(cn2, False)
+            F빈전표초기화(cn2, False)
             cn2.Close()
             UpDownNO.Focus()
         Else
             ' On a failed save, the number goes back to mJunNo and GoNextRow runs.
-            aodi = True '여러번 들어오는것을 방지.
+            is전표번호복원중 = True '여러번 들어오는것을 방지.
             UpDownNO.Value = mJunNo
             UpDownNO.Text = mJunNo
             GoNextRow(True, True)
-            aodi = False
+            is전표번호복원중 = False
         End If
     End Sub
 
-    Private Sub aogp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles UpDownNO.KeyUp
-        ' Example: 0 or 100000 calls aoif(True). At 99999 a message is shown, and Enter (key value
-        ' 13) then still passes to aohv.
+    Private Sub UpDownNO_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles UpDownNO.KeyUp
+        ' Example: 0 or 100000 calls F신규전표준비(True). At 99999 a message is shown, and Enter (key value
+        ' 13) then still passes to bt불러오기_Click.
         If UpDownNO.Value < 1 Or UpDownNO.Value > 99999 Then
-            aoif(True)
+            F신규전표준비(True)
         Else
             If UpDownNO.Value >= 99999 Then
                 MsgBox(systemOK(32560))
             End If
             If (UpDownNO.Value >= 1 Or UpDownNO.Value <= 99999) AndAlso e.KeyValue = Keys.Enter AndAlso (UpDownNO.Value >= 1 Or UpDownNO.Value <= 99999) Then
-                aohv(sender, e)
+                bt불러오기_Click(sender, e)
             End If
         End If
     End Sub
 
-    Private Sub aogq(sender As System.Object, e As System.EventArgs) Handles cb입력구분.GotFocus
+    Private Sub cb입력구분_GotFocus(sender As System.Object, e As System.EventArgs) Handles cb입력구분.GotFocus
         F셀내용복구()
     End Sub
 
-    Private Sub aogr(sender As System.Object, e As System.EventArgs) Handles cb입력구분.SelectedIndexChanged
+    Private Sub cb입력구분_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cb입력구분.SelectedIndexChanged
         Dim 전표분류 As Integer
         Dim 콤보텍스트 As String
         Dim 원본콤보인덱스 As Integer
@@ -333,10 +333,10 @@ Partial Public Class TIOSHEET
         ' aComKind제품별콤보. Cancel or a failed save puts the combo back to this index.
         aode = True
         Cursor = Cursors.WaitCursor
-        ' The save and the aogf reload both run before aogs reads the new combo text into
+        ' The save and the F빈전표초기화 reload both run before aogs reads the new combo text into
         ' InWorkKind.
         If isFormLoad Then
-            If mUpdate = True AndAlso aoia(util.CTOD(mDate)) = False Then
+            If mUpdate = True AndAlso F날짜규칙점검(util.CTOD(mDate)) = False Then
                 util.SIGN(32682, 2, "", True, False, True)
                 mUpdate = False
             End If
@@ -365,11 +365,11 @@ Partial Public Class TIOSHEET
             End If
             Dim cn2 As New OleDbConnection(config.ConnStr)
             cn2.Open()
-            aogf(cn2, False)
+            F빈전표초기화(cn2, False)
             cn2.Close()
         End If
         ' When aogs refuses the type, the combo and the type are put back here, and
-        ' aode stays false so aoif(False) is skipped. aoif(False) runs whenever aode is true.
+        ' aode stays false so F신규전표준비(False) is skipped. F신규전표준비(False) runs whenever aode is true.
         If aogs() = False Then
             aode = False '여러번 들어오는것을 방지.
             cb입력구분.SelectedIndex = 전표분류
@@ -378,7 +378,7 @@ Partial Public Class TIOSHEET
             F창제목(False)
         End If
         If aode Then
-            aoif(False)
+            F신규전표준비(False)
         Else
             aode = True
         End If
@@ -413,7 +413,7 @@ Partial Public Class TIOSHEET
             aogs = False
             Exit Function
         End If
-        aogt()
+        F입력구분색상()
         aogs = True
     End Function
 
@@ -421,7 +421,7 @@ Partial Public Class TIOSHEET
     ''' Reads MainUt.xKindColor(InWorkKind). Element 0 is the back colour of both buttons, 1 is
     ''' their fore colour, and 2 is the fore colour of the three total labels.
     ''' </summary>
-    Private Sub aogt()
+    Private Sub F입력구분색상()
         '폼색변경
         bt입력구분.BackColor = MainUt.xKindColor(InWorkKind)(0)
         bt거래일자.BackColor = bt입력구분.BackColor()

@@ -4,7 +4,7 @@ Imports FarPoint.Win.Spread
 Partial Public Class TIOSHEET
 	Inherits System.Windows.Forms.Form
 
-	Private Sub aoik(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt지판.Click
+	Private Sub bt지판_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt지판.Click
 
 		Dim Cnn As OleDb.OleDbConnection
 		Dim IsSv As Boolean
@@ -90,7 +90,7 @@ Partial Public Class TIOSHEET
 		End If
 
 		'20070716 중복체크 전 거래처 체크
-		Call aoic(Cnn)
+		Call F거래처라벨표시(Cnn)
 
 		blRtn = True
 		' With cfgJUNPO_REP = 1, looks for a slip with the same date and number in the table named
@@ -143,21 +143,21 @@ Partial Public Class TIOSHEET
 
 							Cnn.Close()
 
-							If aohx(True, False) = False Then aogr(New Object, New System.EventArgs)
+							If F전표열기(True, False) = False Then cb입력구분_SelectedIndexChanged(New Object, New System.EventArgs)
 
 
-							aohz()
+							F합계줄표시()
 
 							Me.Cursor = Cursors.Arrow
-							' Only choice 3 also opens aojt, and only while bt입출금 is enabled and
+							' Only choice 3 also opens bt입출금_Click, and only while bt입출금 is enabled and
 							' the kind is 1, 2, 3, 4, 22 or 23.
 							If li = 3 Then
 								If bt입출금.Enabled = True Then
 									Select Case InWorkKind
 										Case 1, 3, 22
-											aojt(New Object, New System.EventArgs)
+											bt입출금_Click(New Object, New System.EventArgs)
 										Case 2, 4, 23
-											aojt(New Object, New System.EventArgs)
+											bt입출금_Click(New Object, New System.EventArgs)
 									End Select
 								End If
 							End If
@@ -246,7 +246,7 @@ Partial Public Class TIOSHEET
 
 	End Sub
 
-	Private Sub aoil(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt삭제.Click
+	Private Sub bt삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt삭제.Click
 		F삭제()
 	End Sub
 
@@ -325,7 +325,7 @@ Partial Public Class TIOSHEET
 				End If
 			End If
 			For aa22 = 0 To fpS.ColumnCount - 1
-				dt(aa22) = fpS.Cells(aojv(h), aa22).Value
+				dt(aa22) = fpS.Cells(F논리행첫줄(h), aa22).Value
 			Next
 			aoff.Add(dt.Clone)
 			bt되돌리기.Visible = True
@@ -369,8 +369,8 @@ Partial Public Class TIOSHEET
 			myRowNo = 0
 		End If
 
-		' Keeps at least one input row, added through Row증가 with aodn.
-		If (fpS.RowCount = 0) Then Row증가(aodn, True)
+		' Keeps at least one input row, added through Row증가 with m라인증가수.
+		If (fpS.RowCount = 0) Then Row증가(m라인증가수, True)
 
 		fpS.ClearSelection()
 
@@ -380,7 +380,7 @@ Partial Public Class TIOSHEET
 		SumDisp(False)
 
 		Me.Cursor = Cursors.Arrow
-		aogu(myRowNo)
+		F처리후커서이동(myRowNo)
 	End Sub
 
 
@@ -390,10 +390,10 @@ Partial Public Class TIOSHEET
 
 	Private Function aoim() As Boolean
 
-		' An edited slip must pass aoia for its date; otherwise the function exits before saving
+		' An edited slip must pass F날짜규칙점검 for its date; otherwise the function exits before saving
 		' and returns False.
 		If mUpdate = True Then
-			If aoia(CTOD(mDate)) = False Then
+			If F날짜규칙점검(CTOD(mDate)) = False Then
 				SIGN("현재선택된 [년도]에서는 수정할 수 없습니다.", 2, "", True, False, True)
 				Exit Function
 			End If
@@ -425,7 +425,7 @@ Partial Public Class TIOSHEET
 					End With
 				End If
 			End If
-			aohy(aa)
+			F전표합계표시(aa)
 			aa.Close()
 		End If
 		' Runs whether or not SaveData succeeded, so the grid always returns to editing on the

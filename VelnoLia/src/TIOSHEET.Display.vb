@@ -257,7 +257,7 @@ Partial Public Class TIOSHEET
     ''' Moves the cursor after a row is handled. A row past the end goes to an empty row, and any
     ''' other row starts at its ZACODE column and then advances.
     ''' </summary>
-    Private Sub aogu(ByVal mRow As Integer)
+    Private Sub F처리후커서이동(ByVal mRow As Integer)
 
         ' RowCount-1 is the last index, so mRow equal to RowCount counts as past the end.
         If mRow > fpS.RowCount - 1 Then

@@ -163,9 +163,9 @@ Partial Public Class TIOSHEET
                     Msg = Protection.Guard.Text(3371734) & StrIF(NotInclude현재행이후, "현재행이후", "") & _
                           Protection.Guard.Text(3371774) & StrIF(NotInclude현재행이전, Protection.Guard.Text(3371780), "") & _
                           Protection.Guard.Text(3371788) & (r + 1) & Protection.Guard.Text(3371796)
-                    공급처 = fpS.Cells(aojv(r), f.pos(Protection.Guard.Text(3371804), True, True)).Text
+                    공급처 = fpS.Cells(F논리행첫줄(r), f.pos(Protection.Guard.Text(3371804), True, True)).Text
                     For i = 0 To fpS.ColumnCount - 1
-                        ar(i) = fpS.Cells(aojv(r), i).Value
+                        ar(i) = fpS.Cells(F논리행첫줄(r), i).Value
                         ' Non-empty values are appended to the log message, each followed by a
                         ' separator, in column order.
                         If Not ar(i) Is Nothing Then Msg = Msg & ar(i).ToString.Trim & Protection.Guard.Text(3371818)

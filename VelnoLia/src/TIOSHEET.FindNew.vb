@@ -8,7 +8,7 @@ Partial Public Class TIOSHEET
     ''' leaving it open. A zero mCust means no partner is chosen: the labels are blanked and the
     ''' price grade is set to -1 before returning early.
     ''' </summary>
-    Private Sub aoic(ByVal conn As OleDbConnection)
+    Private Sub F거래처라벨표시(ByVal conn As OleDbConnection)
         Dim cmd As OleDbDataAdapter
         Dim svcust As String
         svcust = ""
@@ -210,18 +210,18 @@ Partial Public Class TIOSHEET
         ilI.MinimizeBox = False
         ilI.ShowDialog()
         ' A returned number of -1 requests a new slip. The connection is closed first because
-        ' aoif opens its own.
+        ' F신규전표준비 opens its own.
         If ilI.mJunNo = -1 Then
             ilI.Dispose()
             conn.Close()
-            Call aoif(True)
+            Call F신규전표준비(True)
         ElseIf ilI.DialogResult = Windows.Forms.DialogResult.OK Then
             ' If moving to the chosen date fails, a new slip is started with the date check left
             ' on, and the search ends.
             If F날짜변경(util.CTOD(ilI.mDate)) = False Then
                 ilI.Dispose()
                 conn.Close()
-                Call aoif(False)
+                Call F신규전표준비(False)
                 F화면정리()
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
@@ -258,7 +258,7 @@ Partial Public Class TIOSHEET
     Private Sub bt신규_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt신규.Click
         Call F셀내용복구()
         Me.Cursor = Cursors.WaitCursor
-        aoif(True)
+        F신규전표준비(True)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class TIOSHEET
     ''' check the entry kind's right, check branch and fixed-staff limits, and make sure the year's
     ''' IL table exists. It then unlocks input and moves to the partner field.
     ''' </summary>
-    Private Sub aoif(Optional ByVal skipDateCheck As Boolean = False)
+    Private Sub F신규전표준비(Optional ByVal skipDateCheck As Boolean = False)
         ' If the current date does not allow saving, the user is warned and the edits are dropped,
         ' so no save prompt follows.
         If mUpdate Then

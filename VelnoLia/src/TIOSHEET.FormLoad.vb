@@ -5,7 +5,7 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' aocw is the stored layout string read under key aoct, or aocs when nothing is stored. aocx
-    ''' is the part of aocw from character 19 on and holds the three-digit column widths that aoge
+    ''' is the part of aocw from character 19 on and holds the three-digit column widths that F폼크기복원
     ''' applies.
     ''' </summary>
     Private aocs As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("aocs"), aoct As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("aoct"), aocw As String, aocx As String
@@ -14,24 +14,24 @@ Partial Public Class TIOSHEET
     ''' </summary>
     Private aode As Boolean
     ''' <summary>
-    ''' Row count that aogf passes to Row증가 when it rebuilds the empty grid.
+    ''' Row count that F빈전표초기화 passes to Row증가 when it rebuilds the empty grid.
     ''' </summary>
-    Private aodn As Integer
+    Private m라인증가수 As Integer
     ''' <summary>
-    ''' Set on entry to aogf. While it is True, any further call to aogf returns without doing
+    ''' Set on entry to F빈전표초기화. While it is True, any further call to F빈전표초기화 returns without doing
     ''' anything.
     ''' </summary>
-    Private aodo As Boolean
+    Private is빈전표초기화중 As Boolean
     ''' <summary>
     ''' True only during the spans in which FormLoad writes dt날짜.Value itself; it is lowered again
     ''' once mDate is in sync.
     ''' </summary>
-    Private aodp As Boolean
+    Private is날짜설정중 As Boolean
     ''' <summary>
     ''' Calendar helper that FormLoad builds over Fp달력, Fps달력 and bt오늘, starting at config.x가상시계. It
     ''' is redrawn when init_mDate supplies a date.
     ''' </summary>
-    Private aoes As C달력
+    Private m폼달력 As C달력
     ''' <summary>
     ''' Read from a stored setting, then forced to 0 unless MainUt.VIP유료(False) is True.
     ''' </summary>
@@ -49,16 +49,16 @@ Partial Public Class TIOSHEET
     ''' True when one stored number is 0 or a second one is 2. It decides whether ctm수량입력 is
     ''' enabled.
     ''' </summary>
-    Private aofj As Boolean
+    Private is수량입력허용 As Boolean
     ''' <summary>
-    ''' Same test as aofj, except the second stored number must be 1. It decides whether ctm단가입력 is
+    ''' Same test as is수량입력허용, except the second stored number must be 1. It decides whether ctm단가입력 is
     ''' enabled.
     ''' </summary>
-    Private aofk As Boolean
+    Private is단가입력허용 As Boolean
 
     ''' <summary>
     ''' The body runs only when the check on 17840 returns False. The steps must stay in this order.
-    ''' Menu state is set first. fp정의 runs before aoge sets widths by column index. MinDate is set
+    ''' Menu state is set first. fp정의 runs before F폼크기복원 sets widths by column index. MinDate is set
     ''' before Value. isFormLoad turns True before the slip is loaded at the end.
     ''' </summary>
     Public Sub FormLoad()
@@ -135,19 +135,19 @@ Partial Public Class TIOSHEET
 
             ' Worked cases: first number 0 gives True whatever the second is; first 1 and second 2
             ' gives True; first 1 and second 0 gives False.
-            aofj = util.BooIF(util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343866), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343890), "") = 0 Or util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343896), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343920), "") = 2, True, False)
-            aofk = util.BooIF(util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343926), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343950), "") = 0 Or util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343956), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343980), "") = 1, True, False)
+            is수량입력허용 = util.BooIF(util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343866), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343890), "") = 0 Or util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343896), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343920), "") = 2, True, False)
+            is단가입력허용 = util.BooIF(util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343926), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343950), "") = 0 Or util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343956), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343980), "") = 1, True, False)
 
             ' A disabled item is also unticked right after this. For quantity, a value is written
             ' back to the settings and the caption is rebuilt, so a disabled item never shows as
             ' ticked.
-            ctm수량입력.Enabled = aofj
-            ctm단가입력.Enabled = aofk
+            ctm수량입력.Enabled = is수량입력허용
+            ctm단가입력.Enabled = is단가입력허용
             '적용으로 없어진 체크 무력화(-)
-            If Not aofj Then ctm수량입력.Checked = False : util.cfg(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343986), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344006)) : ctm수량입력.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344012) & util.cfgRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344028), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344048), "")
+            If Not is수량입력허용 Then ctm수량입력.Checked = False : util.cfg(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3343986), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344006)) : ctm수량입력.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344012) & util.cfgRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344028), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344048), "")
             ' The 단가 item is only unticked and retitled; unlike the quantity item, nothing is
             ' written back to the settings.
-            If Not aofk Then ctm단가입력.Checked = False : ctm단가입력.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344054)
+            If Not is단가입력허용 Then ctm단가입력.Checked = False : ctm단가입력.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344054)
             If config.svFBANOL3 = 2 Then ctm부가세입력.Checked = True
 
             ' When the stored number is not 0, the calendar and all five date-jump buttons are
@@ -224,17 +224,17 @@ Partial Public Class TIOSHEET
                 ctm핸디터미널수신.Visible = False
                 ctm핸디터미널변환.Visible = False
             End If
-            ' Order matters: aoge writes widths to fpS.Columns by index, so it runs after fp정의.
+            ' Order matters: F폼크기복원 writes widths to fpS.Columns by index, so it runs after fp정의.
             F라이트제한()
             fp정의()
-            aoge()
+            F폼크기복원()
 
             util.fpSpread폰트(fp, fpS, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344324), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344344))
             aofi = OilUtil.F단위컬럼양식읽기()
             ' The calendar gets its own controls, the virtual clock, the number 25 and WhiteSmoke,
             ' exactly as given here.
-            aoes = New C달력(Me.Fp달력, Me.Fps달력, Me.bt오늘, config.x가상시계, 25, Color.WhiteSmoke)
-            aodp = True
+            m폼달력 = New C달력(Me.Fp달력, Me.Fps달력, Me.bt오늘, config.x가상시계, 25, Color.WhiteSmoke)
+            is날짜설정중 = True
             dt날짜.Format = DateTimePickerFormat.Custom
             ' A stored 0 picks the first custom format; any other value picks the second.
             If util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344352), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344370), "") = 0 Then
@@ -248,7 +248,7 @@ Partial Public Class TIOSHEET
             dt날짜.MinDate = util.CTOD(util.drSTR(config.svSTARTYEAR, 4) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3344434))
             dt날짜.Value = config.x가상시계
             mDate = util.DTOC(dt날짜.Value, False, 0)
-            aodp = False
+            is날짜설정중 = False
             aode = False
             ' Setting DataSource can select an entry by itself, so the next line overrides that
             ' choice with initWork.
@@ -259,20 +259,20 @@ Partial Public Class TIOSHEET
             '_________________________
 
             aode = True
-            ' From here on aogf is allowed to run.
+            ' From here on F빈전표초기화 is allowed to run.
             isFormLoad = True
 
             ' A caller-supplied date means an existing slip is opened. It is shown both in the
             ' picker and the calendar, and UpDownNO gets the slip number.
             If init_mDate <> "" Then
                 '인수 들어오는 경우
-                aodp = True : dt날짜.Value = util.CTOD(init_mDate)
-                aoes.F달력표시(dt날짜.Value, False, False)
+                is날짜설정중 = True : dt날짜.Value = util.CTOD(init_mDate)
+                m폼달력.F달력표시(dt날짜.Value, False, False)
                 mDate = util.DTOC(dt날짜.Value, False, 0) : UpDownNO.Value = init_dNo
-                aodp = False
+                is날짜설정중 = False
 
                 ' The connection is opened only for F전표보호. It is closed on both branches before
-                ' aohx or aohz runs.
+                ' F전표열기 or F합계줄표시 runs.
                 Dim ptConn As New OleDbConnection(config.ConnStr)
                 ptConn.Open()
                 ' When F전표보호 returns False, the requested slip is not loaded and aoep records the
@@ -283,11 +283,11 @@ Partial Public Class TIOSHEET
                     aoep = True 'F전표보호 창뜬다음에 로드 종료시키면 무한로드시작->메시지박스,창->컨디션
                 Else
                     ptConn.Close()
-                    aohx(True, False)
-                    aohz()
+                    F전표열기(True, False)
+                    F합계줄표시()
                 End If
             ElseIf Not is포스처리중 Then
-                aoif(False)
+                F신규전표준비(False)
             End If
             ' KeyPreview sends key presses to the form's handlers before the focused control sees
             ' them.
@@ -300,7 +300,7 @@ Partial Public Class TIOSHEET
     ''' 14–18 are read as numbers and passed to MainUt.F폼조정_독립. From character 19 on, every three
     ''' characters give one column width. The body runs only when the check on 17844 returns True.
     ''' </summary>
-    Private Sub aoge()
+    Private Sub F폼크기복원()
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(17844) Then
             aocw = util.cfgRead(aoct, aocs, "")
             ' A blank or all-space stored value falls back to the layout in aocs.
@@ -344,24 +344,24 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' Resets the form to a blank new slip. It runs only when the check on 17848 returns False,
-    ''' isFormLoad is True and aodo is False. It clears the slip state, turns the customer, staff
+    ''' isFormLoad is True and is빈전표초기화중 is False. It clears the slip state, turns the customer, staff
     ''' and branch fields back into empty labels with their buttons disabled, and resets the totals.
-    ''' It then rebuilds an empty grid of aodn rows, recomputes the sums and switches edit mode on
+    ''' It then rebuilds an empty grid of m라인증가수 rows, recomputes the sums and switches edit mode on
     ''' ptConn. Finally it focuses bt신규 and calls aogg.
     ''' </summary>
-    Private Sub aogf(ptConn As OleDbConnection, Optional ptMsgStart As Boolean = False)
+    Private Sub F빈전표초기화(ptConn As OleDbConnection, Optional ptMsgStart As Boolean = False)
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(17848) Then
             '신규전표생성
-            If Not isFormLoad OrElse aodo Then Exit Sub
+            If Not isFormLoad OrElse is빈전표초기화중 Then Exit Sub
 
             ' Set before any other work, so a call that arrives while this reset is running
             ' returns early.
-            aodo = True
+            is빈전표초기화중 = True
             mUpdate = False
             init전표()
             al원본전표 = New ArrayList
 
-            aohz()
+            F합계줄표시()
             bt상호.Enabled = False
             ' For each pair the text box is hidden and emptied, and the matching label is shown
             ' with empty text.
@@ -393,10 +393,10 @@ Partial Public Class TIOSHEET
             ' previous slip survives.
             fpS.RowCount = 0
 
-            Row증가(aodn, True)
+            Row증가(m라인증가수, True)
             ' Sums are recomputed only after the empty rows exist.
             initSum(False)
-            ' ptConn comes from the caller; aogf neither opens nor closes it.
+            ' ptConn comes from the caller; F빈전표초기화 neither opens nor closes it.
             EditMode(ptConn, False, False)
             bt신규.Focus()
 

@@ -101,8 +101,8 @@ Partial Public Class TIOSHEET
         fpS.SelectionPolicy = FarPoint.Win.Spread.Model.SelectionPolicy.MultiRange
         F스프레드콘트롤키무력화(fp)
 
-        ' The row count comes from aodn.
-        fpS.RowCount = aodn
+        ' The row count comes from m라인증가수.
+        fpS.RowCount = m라인증가수
         ' Columns(from, to) hides every column from 물류코드 through the last one.
         fpS.Columns(f.pos("물류코드", True, True), fpS.ColumnCount - 1).Visible = False
         ' This runs after the range hide above, so 출고처코드 is visible exactly when cfgFJUNINP17 is 3

@@ -5,16 +5,16 @@ Partial Public Class TIOSHEET
     ''' Row that was active when editing started; the GUBUN cursor check in fp_EditModeOn reads the
     ''' YBon cell of this row.
     ''' </summary>
-    Dim aodm As Int32
+    Dim m편집시작행 As Int32
     ''' <summary>
-    ''' aoef to aoei hold the last IME mode used in the IPSAE1/IPSAE2, GUBUN, ITEM and SPEC columns.
+    ''' mIme입새 to mIme규격 hold the last IME mode used in the IPSAE1/IPSAE2, GUBUN, ITEM and SPEC columns.
     ''' fp_EditModeOff stores a mode only when the matching cfgFHAN setting is 3, and fp_EditModeOn
     ''' applies it again.
     ''' </summary>
-    Private aoef As System.Windows.Forms.ImeMode
-    Private aoeg As System.Windows.Forms.ImeMode
-    Private aoeh As System.Windows.Forms.ImeMode
-    Private aoei As System.Windows.Forms.ImeMode
+    Private mIme입새 As System.Windows.Forms.ImeMode
+    Private mIme구분 As System.Windows.Forms.ImeMode
+    Private mIme품목 As System.Windows.Forms.ImeMode
+    Private mIme규격 As System.Windows.Forms.ImeMode
 
 
     ''' <summary>
@@ -53,22 +53,22 @@ Partial Public Class TIOSHEET
             mCurCol = fpS.ActiveColumnIndex
 
 
-            ' Work kinds 7 and 8 always call aojd here. Otherwise, if spec search is checked, the
-            ' cursor jumps to the SPEC cell of the same row. If not, aojd runs only when the row's
+            ' Work kinds 7 and 8 always call bt품목_Click here. Otherwise, if spec search is checked, the
+            ' cursor jumps to the SPEC cell of the same row. If not, bt품목_Click runs only when the row's
             ' ITEMCODE cell is unlocked.
             If mCurCol = f.pos(INSA, True, True) Then
                 If InWorkKind = 7 Or InWorkKind = 8 Then
                     aodh = False
-                    aojd(sender, e)
+                    bt품목_Click(sender, e)
                     fp.EditMode = True
                 Else
                     If ctm규격검색.Checked = True Then
-                        aokl(fpS.ActiveRowIndex, f.pos(SPEC, True, True))
+                        F셀편집이동(fpS.ActiveRowIndex, f.pos(SPEC, True, True))
                     Else
                         If fpS.Cells(fpS.ActiveRowIndex, f.pos(ITEMCODE, True, True)).Locked = False Then
                             aodh = False
                             If aods = False Then
-                                aojd(sender, e)
+                                bt품목_Click(sender, e)
                             End If
                             aods = False
                             fp.EditMode = True
@@ -78,10 +78,10 @@ Partial Public Class TIOSHEET
 
             ElseIf mCurCol = f.pos(GESAN, True, True) Then
                 If InWorkKind = 7 Or InWorkKind = 8 Then
-                    aojc()
+                    F바코드입력처리()
                 ElseIf fpS.Cells(fpS.ActiveRowIndex, f.pos(MIDUNG, True, True)).Locked = False Then
                     aodh = False
-                    aojd(sender, e)
+                    bt품목_Click(sender, e)
                     fp.EditMode = True
                 End If
 
@@ -122,7 +122,7 @@ Partial Public Class TIOSHEET
         Dim d As FarPoint.Win.Spread.CellType.GeneralEditor
         Dim mCol As Int32
 
-        aodm = fpS.ActiveRowIndex
+        m편집시작행 = fpS.ActiveRowIndex
 
         d = fp.EditingControl
         CType(d, FarPoint.Win.SuperEditBase).BackColor = Color.GreenYellow
@@ -133,21 +133,21 @@ Partial Public Class TIOSHEET
         If mCol = f.pos(IPSAE1, True, True) OrElse mCol = f.pos(IPSAE2, True, True) Then
             Select Case config.cfgFHAN_ON2
                 Case 2 : fp.ImeMode = Windows.Forms.ImeMode.Alpha
-                Case 3 : fp.ImeMode = aoef
+                Case 3 : fp.ImeMode = mIme입새
                 Case Else : fp.ImeMode = Windows.Forms.ImeMode.Hangul
             End Select
 
         ElseIf mCol = f.pos(GUBUN, True, True) Then
             Select Case config.cfgFHAN_ON3
                 Case 2 : fp.ImeMode = Windows.Forms.ImeMode.Alpha
-                Case 3 : fp.ImeMode = aoeg
+                Case 3 : fp.ImeMode = mIme구분
                 Case Else : fp.ImeMode = Windows.Forms.ImeMode.Hangul
             End Select
 
             ' The cursor position set above is overridden only when the PANEL17 setting is 1 and
             ' the YBon cell of the editing row has non-blank text.
             If util.cfg숫자(PANEL17, "", "") = 1 Then
-                If fpS.Cells(aodm, f.pos(YBon, True, True)).Text.Trim.Length > 0 Then
+                If fpS.Cells(m편집시작행, f.pos(YBon, True, True)).Text.Trim.Length > 0 Then
                     d.EditModeCursorPosition = CType(2, FarPoint.Win.EditModeCursorPosition)
                 End If
             End If
@@ -157,14 +157,14 @@ Partial Public Class TIOSHEET
             ' mode.
             Select Case config.cfgFHAN_ON1
                 Case 2 : fp.ImeMode = Windows.Forms.ImeMode.Alpha
-                Case 3 : fp.ImeMode = aoeh
+                Case 3 : fp.ImeMode = mIme품목
                 Case Else : fp.ImeMode = Windows.Forms.ImeMode.Hangul
             End Select
 
         ElseIf mCol = f.pos(SPEC, True, True) Then
             Select Case config.cfgFHAN_ON1
                 Case 2 : fp.ImeMode = Windows.Forms.ImeMode.Alpha
-                Case 3 : fp.ImeMode = aoei
+                Case 3 : fp.ImeMode = mIme규격
                 Case Else : fp.ImeMode = Windows.Forms.ImeMode.Hangul
             End Select
         End If
@@ -179,13 +179,13 @@ Partial Public Class TIOSHEET
         Dim mCol As Int32
         mCol = fpS.ActiveColumnIndex
         If (mCol = f.pos(IPSAE1, True, True)) OrElse (mCol = f.pos(IPSAE2, True, True)) Then
-            If config.cfgFHAN_ON2 = 3 Then aoef = fp.ImeMode
+            If config.cfgFHAN_ON2 = 3 Then mIme입새 = fp.ImeMode
         ElseIf mCol = f.pos(GUBUN, True, True) Then
-            If config.cfgFHAN_ON3 = 3 Then aoeg = fp.ImeMode
+            If config.cfgFHAN_ON3 = 3 Then mIme구분 = fp.ImeMode
         ElseIf mCol = f.pos(ITEM, True, True) Then
-            If config.cfgFHAN_ON1 = 3 Then aoeh = fp.ImeMode
+            If config.cfgFHAN_ON1 = 3 Then mIme품목 = fp.ImeMode
         ElseIf mCol = f.pos(SPEC, True, True) Then
-            If config.cfgFHAN_ON1 = 3 Then aoei = fp.ImeMode
+            If config.cfgFHAN_ON1 = 3 Then mIme규격 = fp.ImeMode
         End If
         aokb(True)
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class TIOSHEET
                     Call aogv()
                 End If
             Case f.pos(JINE, True, True)
-                If fpS.Cells(row, f.pos(JINE, True, True)).Locked = False Then aogw()
+                If fpS.Cells(row, f.pos(JINE, True, True)).Locked = False Then F행금액계산()
             Case f.pos(SANRAY, True, True)
                 If fpS.Cells(row, f.pos(SANRAY, True, True)).Locked = False Then aohc()
             Case f.pos(MAEOUT, True, True)
@@ -252,7 +252,7 @@ Partial Public Class TIOSHEET
     ''' Sets the active cell, calls aokb with True and then False, and reopens edit mode so typing
     ''' can continue in the new cell.
     ''' </summary>
-    Private Sub aokl(ByVal row As Int32, ByVal col As Int32)
+    Private Sub F셀편집이동(ByVal row As Int32, ByVal col As Int32)
         fpS.SetActiveCell(row, col)
 
         aokb(True)

@@ -116,9 +116,9 @@ Partial Public Class TIOSHEET
     ''' Name of the remark box that has focus, set on Enter and cleared on Leave; the F9 handler
     ''' uses it to decide which box receives the text picked in the dialog.
     ''' </summary>
-    Dim aofd As String
+    Dim m비고포커스 As String
     Private Sub tb비고_Enter(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles tb비고1.Enter, tb비고2.Enter, tb송장.Enter
-        aofd = PTR_EVENT_SENDER.Name.ToString
+        m비고포커스 = PTR_EVENT_SENDER.Name.ToString
         Exit Sub
     End Sub
     ''' <summary>
@@ -126,7 +126,7 @@ Partial Public Class TIOSHEET
     ''' tb송장 moves focus nowhere.
     ''' </summary>
     Private Sub tb비고_Leave(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles tb비고1.Leave, tb비고2.Leave, tb송장.Leave
-        aofd = ""
+        m비고포커스 = ""
 
         Select Case PTR_EVENT_SENDER.Name.ToString
             Case FSTRtb비고1
@@ -147,7 +147,7 @@ Partial Public Class TIOSHEET
     End Sub
     ''' <summary>
     ''' F9 opens frmBIGO as a modal dialog; on OK the returned text, with trailing spaces removed,
-    ''' goes into the box named in aofd, and any name other than the two remark boxes falls through
+    ''' goes into the box named in m비고포커스, and any name other than the two remark boxes falls through
     ''' to tb송장. Enter follows the same routing as the Leave handler.
     ''' </summary>
     Private Sub tb비고_KeyUp(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.Windows.Forms.KeyEventArgs) Handles tb비고1.KeyUp, tb비고2.KeyUp, tb송장.KeyUp
@@ -157,9 +157,9 @@ Partial Public Class TIOSHEET
             v0.ShowDialog()
             If v0.DialogResult = Windows.Forms.DialogResult.OK Then
                 mUpdate = True
-                If aofd = FSTRtb비고1 Then
+                If m비고포커스 = FSTRtb비고1 Then
                     tb비고1.Text = v0.cReturn.TrimEnd()
-                ElseIf aofd = FSTRtb비고2 Then
+                ElseIf m비고포커스 = FSTRtb비고2 Then
                     tb비고2.Text = v0.cReturn.TrimEnd()
                 Else
                     tb송장.Text = v0.cReturn.TrimEnd()
@@ -354,9 +354,9 @@ Partial Public Class TIOSHEET
         jjj.Dispose()
     End Sub
     Private Sub ctm견적서로인쇄_Click(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles ctm견적서로인쇄.Click
-        aodz = True
-        Call aois(PTR_EVENT_SENDER, PTR_EVENT_ARGS)
-        aodz = False
+        is거래명세서강제 = True
+        Call bt거래표_Click(PTR_EVENT_SENDER, PTR_EVENT_ARGS)
+        is거래명세서강제 = False
     End Sub
     Private Sub UpDownNO_Click(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles UpDownNO.Click
         ' Selects the whole number so typing replaces it; for a value of 125 the selection covers
@@ -435,13 +435,13 @@ Partial Public Class TIOSHEET
     '잘라내기 전체
     Private Sub ctm잘라내기_Click(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles ctm잘라내기전체.Click, _
                                                                                      ctm잘라내기선택.Click
-        ' Both cut items run aomb with False first; the second argument is True for the
+        ' Both cut items run F복사후삭제 with False first; the second argument is True for the
         ' whole-sheet item and False for the selection item, and any other name does nothing.
         Select Case PTR_EVENT_SENDER.Name
             Case "ctm잘라내기전체"
-                aomb(False, True)
+                F복사후삭제(False, True)
             Case "ctm잘라내기선택"
-                aomb(False, False)
+                F복사후삭제(False, False)
             Case Else
 
         End Select

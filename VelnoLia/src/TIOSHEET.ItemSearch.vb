@@ -32,7 +32,7 @@ Partial Public Class TIOSHEET
     ''' Form state written here, such as mUpdate, bt품목_OK, 셋트포장처리중, is단축입력Array and is다음행이동, is read
     ''' by other handlers.
     ''' </summary>
-    Private Sub aojd(sender As Object, e As EventArgs) Handles bt품목.Click
+    Private Sub bt품목_Click(sender As Object, e As EventArgs) Handles bt품목.Click
         ' Set to True only when the item's pack quantity replaces NEA; it then stops the
         ' default-quantity setting from overwriting the quantity cell when the cursor is placed.
         Dim 입수반영 As Boolean
@@ -803,7 +803,7 @@ Partial Public Class TIOSHEET
                 ' input, defaults and industry conversions are applied first.
                 If F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379504))) = False AndAlso isLot = False Then
                     Call GF_DISP(nR, True, True)
-                    Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379522)))
+                    Call F셀편집이동(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379522)))
                 ElseIf F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379540))) = False Then
                     Dim NPR확인 As Decimal
                     NEA = drVAL(fpS.Cells(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379548))).Text)
@@ -857,9 +857,9 @@ Partial Public Class TIOSHEET
 
                     Call GF_DISP(nR, True, True)
                     If config.cfgFWORK = 38 Then
-                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379758)))
+                        Call F셀편집이동(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379758)))
                     Else
-                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379766)))
+                        Call F셀편집이동(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379766)))
                     End If
                 Else
                     ' When no unit input is pending, the quantity is set to the default from
@@ -871,11 +871,11 @@ Partial Public Class TIOSHEET
                     Call F수량단가확인()
                     Call GF_DISP(nR, True, True)
                     If F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379814))) = False Then
-                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379824)))
+                        Call F셀편집이동(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379824)))
                     ElseIf F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379834))) = False Then
-                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379842)))
+                        Call F셀편집이동(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379842)))
                     ElseIf F단위입력(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379850))) = False Then
-                        Call aokl(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379858)))
+                        Call F셀편집이동(nR, pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3379858)))
                     ElseIf 셋트포장처리중 Then
                         Go셋트처리작업완료()
                     Else

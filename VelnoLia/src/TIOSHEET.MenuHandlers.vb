@@ -10,7 +10,7 @@ Partial Public Class TIOSHEET
     ''' active row. With bFORCESET every row is scanned. Otherwise only rows selected in column 0
     ''' are kept.
     ''' </summary>
-    Private Sub aomb(Optional ByVal a지점고정 As Boolean = False, Optional ByVal bFORCESET As Boolean = False)
+    Private Sub F복사후삭제(Optional ByVal a지점고정 As Boolean = False, Optional ByVal bFORCESET As Boolean = False)
         Dim na As Object()
         Dim sPCODE As String
         Dim nRow As Integer
@@ -115,7 +115,7 @@ Partial Public Class TIOSHEET
     ''' cfg fields, keeping the two in step. Turning it on stores mCust; turning it off stores 0 in
     ''' both.
     ''' </summary>
-    Private Sub aomc(sender As Object, e As EventArgs) Handles ctm지점고정.Click
+    Private Sub ctm지점고정_Click(sender As Object, e As EventArgs) Handles ctm지점고정.Click
 
         ctm지점고정.Checked = Not ctm지점고정.Checked
 
@@ -158,7 +158,7 @@ Partial Public Class TIOSHEET
         End If
     End Sub
 
-    Private Sub aomd(sender As Object, e As EventArgs) Handles bt상세설명.Click
+    Private Sub bt상세설명_Click(sender As Object, e As EventArgs) Handles bt상세설명.Click
         F셀내용복구()
         Dim owin As QNAhelp = New QNAhelp()
         owin.url = UtilWebService.url_Help(584)
@@ -167,10 +167,10 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' Each flag is a one-shot request: it is cleared when its action runs, so every request is
-    ''' handled once. aomp sets aoeo when it rejects a date, so the calendar is redrawn on a later
+    ''' handled once. F날짜이동 sets is가상시계날짜 when it rejects a date, so the calendar is redrawn on a later
     ''' tick.
     ''' </summary>
-    Private Sub aome(sender As Object, e As EventArgs) Handles Timer2.Tick
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         If aoem Then
             fp.EditMode = True
 
@@ -180,14 +180,14 @@ Partial Public Class TIOSHEET
             aoen = False
             tb상호.Focus()
         End If
-        If aoeo Then
-            aoeo = False
-            aoes.F달력표시(Me.dt날짜.Value, True, False)
+        If is가상시계날짜 Then
+            is가상시계날짜 = False
+            m폼달력.F달력표시(Me.dt날짜.Value, True, False)
         End If
     End Sub
 
 
-    Private Sub aomf(sender As Object, e As EventArgs) Handles MyBase.FormClosed
+    Private Sub 모달창카운트_FormClosed(sender As Object, e As EventArgs) Handles MyBase.FormClosed
         ' Lowers the shared modal-window count by one.
         config.x모달창카운트 -= 1
     End Sub
@@ -197,7 +197,7 @@ Partial Public Class TIOSHEET
     ''' that order, and returns True at the first difference. For example, {1,2,3,100} against
     ''' 1,2,3,90 returns True at index 3. original must hold at least four entries.
     ''' </summary>
-    Private Function aomg(ByVal original() As Decimal, ByVal b수량1 As Decimal, ByVal b수량2 As Decimal, ByVal b수량3 As Decimal, ByVal b금액 As Decimal) As Boolean
+    Private Function F수량금액다름(ByVal original() As Decimal, ByVal b수량1 As Decimal, ByVal b수량2 As Decimal, ByVal b수량3 As Decimal, ByVal b금액 As Decimal) As Boolean
         Dim b As Decimal()
 
         Dim i As Integer
@@ -215,7 +215,7 @@ Partial Public Class TIOSHEET
         Return False
     End Function
 
-    Private Sub aomh(sender As Object, e As EventArgs) Handles ctm거래표출력조건창.Click
+    Private Sub ctm거래표출력조건창_Click(sender As Object, e As EventArgs) Handles ctm거래표출력조건창.Click
 
         ctm거래표출력조건창.Checked = Not ctm거래표출력조건창.Checked
         ' The check state is stored as "1" or "0" in both cfgCONWIN_GPR and the form config.
@@ -223,7 +223,7 @@ Partial Public Class TIOSHEET
         util.cfg(FORMCONFIG_CONWIN_GPR, cfgCONWIN_GPR)
     End Sub
 
-    Private Sub aomi(sender As Object, e As EventArgs) Handles ct기타.Popup
+    Private Sub ct기타_Popup(sender As Object, e As EventArgs) Handles ct기타.Popup
         ' The label changes only when the stored value lies from 1 to a단가처리법.Length. A value of 2
         ' shows a단가처리법(1); out-of-range values leave the previous text.
         If util.cfg숫자(DONGKI_PRT, "단가처리법", "") >= Decimal.One AndAlso util.cfg숫자(DONGKI_PRT, "단가처리법", "") <= a단가처리법.Length Then
@@ -232,7 +232,7 @@ Partial Public Class TIOSHEET
     End Sub
 
 
-    Private Sub aomj(sender As Object, e As EventArgs) Handles ToolStrip1.Click
+    Private Sub ToolStrip1_Click(sender As Object, e As EventArgs) Handles ToolStrip1.Click
 
         ' Works only in update mode with at least one row and a valid active row, then passes the
         ' active cell to aokj.
@@ -245,41 +245,41 @@ Partial Public Class TIOSHEET
         End If
     End Sub
 
-    Private Sub aomk(sender As Object, e As EventArgs) Handles bt다음달.Click
+    Private Sub bt다음달_Click(sender As Object, e As EventArgs) Handles bt다음달.Click
 
-        ' All date buttons go through aomp, which applies the start-year limit and the refresh.
-        aomp(dt날짜.Value.AddMonths(1))
+        ' All date buttons go through F날짜이동, which applies the start-year limit and the refresh.
+        F날짜이동(dt날짜.Value.AddMonths(1))
     End Sub
 
 
-    Private Sub aoml(sender As Object, e As EventArgs) Handles bt전월.Click
-        aomp(dt날짜.Value.AddMonths(-1))
+    Private Sub bt전월_Click(sender As Object, e As EventArgs) Handles bt전월.Click
+        F날짜이동(dt날짜.Value.AddMonths(-1))
     End Sub
 
-    Private Sub aomm(sender As Object, e As EventArgs) Handles bt오늘.Click
-        aomp(x가상시계)
+    Private Sub bt오늘_Click(sender As Object, e As EventArgs) Handles bt오늘.Click
+        F날짜이동(x가상시계)
 
     End Sub
 
-    Private Sub aomn(sender As Object, e As EventArgs) Handles bt어제.Click
+    Private Sub bt어제_Click(sender As Object, e As EventArgs) Handles bt어제.Click
 
-        ' aomp calls F셀내용복구 as well, so on this path it runs twice.
+        ' F날짜이동 calls F셀내용복구 as well, so on this path it runs twice.
         F셀내용복구()
-        aomp(dt날짜.Value.AddDays(-1))
+        F날짜이동(dt날짜.Value.AddDays(-1))
     End Sub
 
 
-    Private Sub aomo(sender As Object, e As EventArgs) Handles bt내일.Click
-        aomp(dt날짜.Value.AddDays(1))
+    Private Sub bt내일_Click(sender As Object, e As EventArgs) Handles bt내일.Click
+        F날짜이동(dt날짜.Value.AddDays(1))
 
     End Sub
 
     ''' <summary>
     ''' Moves the sheet to aDate. Dates before svSTARTYEAR are refused: the refusal is logged, a
-    ''' sign is shown, the picker resets to x가상시계, aoeo is set for Timer2, and False is returned.
+    ''' sign is shown, the picker resets to x가상시계, is가상시계날짜 is set for Timer2, and False is returned.
     ''' Otherwise the calendar position and the picker are updated and True is returned.
     ''' </summary>
-    Private Function aomp(ByVal aDate As Date) As Boolean
+    Private Function F날짜이동(ByVal aDate As Date) As Boolean
         Dim bSameDate As Boolean
 
         F셀내용복구()
@@ -288,18 +288,18 @@ Partial Public Class TIOSHEET
             F작업로그기록("년말설정이후 시작년도 경과!", WORKLOG_QNA_SW메세지_111, False, "", 0)
             util.SIGN(일반설정009, 2, 일반설정010, True, False, True)
             dt날짜.Value = x가상시계
-            aoeo = True
+            is가상시계날짜 = True
             Return False
         End If
-        ' True when the formatted target date equals the current mDate; in that case aogm is
+        ' True when the formatted target date equals the current mDate; in that case dt날짜_ValueChanged is
         ' called directly below to reload the same date.
         bSameDate = BooIF(mDate = DTOC(aDate, False, 0), True, False)
 
-        aoes.p현위치날짜 = aDate
+        m폼달력.p현위치날짜 = aDate
         dt날짜.Value = aDate
 
         If bSameDate Then
-            aogm(New Object(), New EventArgs())
+            dt날짜_ValueChanged(New Object(), New EventArgs())
         End If
         ' Set on every accepted date.
         x거래표입력_날짜오류창표시 = True
@@ -309,11 +309,11 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' These labels and the button only restore the cell content.
     ''' </summary>
-    Private Sub aomq(sender As Object, e As EventArgs) Handles bt입력구분.Click, lb전화제목.Click, lb주소제목.Click, lb전잔액.Click, lb출고액.Click, lb부가세.Click, lb합계금.Click, lb입금액.Click, lb잔액.Click
+    Private Sub 셀내용복구_Click(sender As Object, e As EventArgs) Handles bt입력구분.Click, lb전화제목.Click, lb주소제목.Click, lb전잔액.Click, lb출고액.Click, lb부가세.Click, lb합계금.Click, lb입금액.Click, lb잔액.Click
         F셀내용복구()
     End Sub
 
-    Private Sub aomr(sender As Object, e As EventArgs) Handles ctm공거래표인쇄.Click
+    Private Sub ctm공거래표인쇄_Click(sender As Object, e As EventArgs) Handles ctm공거래표인쇄.Click
         ' Without an installed printer the print path is not entered at all.
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
             MsgBox("설치된 프린터가 존재하지 않습니다", MsgBoxStyle.Critical, "프린터 확인")
@@ -324,7 +324,7 @@ Partial Public Class TIOSHEET
         OilUtil.TGPR인쇄(False, True)
     End Sub
 
-    Private Sub aoms(sender As Object, e As EventArgs) Handles ctm팩스요금.Click
+    Private Sub ctm팩스요금_Click(sender As Object, e As EventArgs) Handles ctm팩스요금.Click
         MainUt.F팩스사용요금조회()
     End Sub
 
@@ -334,7 +334,7 @@ Partial Public Class TIOSHEET
     ''' generates the INSERT used by Update for the added row. The adapter opens and closes the
     ''' connection itself.
     ''' </summary>
-    Private Sub aomt(sender As Object, e As EventArgs) Handles ctm원격프린트로인쇄.Click
+    Private Sub ctm원격프린트로인쇄_Click(sender As Object, e As EventArgs) Handles ctm원격프린트로인쇄.Click
         Dim lnv_conn As OleDbConnection = New OleDbConnection(ConnStr)
         Dim lnv_table As System.Data.DataTable = New System.Data.DataTable()
 
@@ -357,11 +357,11 @@ Partial Public Class TIOSHEET
     End Sub
 
 
-    Private Sub aomu(sender As Object, e As EventArgs) Handles ctm운송장인쇄.Click
+    Private Sub ctm운송장인쇄_Click(sender As Object, e As EventArgs) Handles ctm운송장인쇄.Click
         POSutil.F운송장실행(True)
     End Sub
 
-    Private Sub aomv(sender As Object, e As EventArgs) Handles ctm단위란양식변경.Click
+    Private Sub ctm단위란양식변경_Click(sender As Object, e As EventArgs) Handles ctm단위란양식변경.Click
         Dim owin As frm양식변경 = New frm양식변경(32)
         Dim i As Integer
         ' Only on OK is the layout re-read into aofi and reapplied to every row, so a cancel
@@ -376,16 +376,16 @@ Partial Public Class TIOSHEET
     End Sub
 
     ''' <summary>
-    ''' Edits the sender and receiver codes of the current slip. In update mode aoia must accept the
+    ''' Edits the sender and receiver codes of the current slip. In update mode F날짜규칙점검 must accept the
     ''' slip date, and pending edits must save before the dialog opens. On OK one TIO_RES row, keyed
     ''' by date, serial and cust, is updated. The slip is then logged, protected and reloaded.
     ''' </summary>
-    Private Sub aomw(sender As Object, e As EventArgs) Handles ctm발수신변경.Click
+    Private Sub ctm발수신변경_Click(sender As Object, e As EventArgs) Handles ctm발수신변경.Click
         Dim oConnection As OleDbConnection
         Dim oCommand As OleDbCommand
 
         If mUpdate = True Then
-            If aoia(util.CTOD(mDate)) = False Then
+            If F날짜규칙점검(util.CTOD(mDate)) = False Then
                 util.SIGN(일반설정011, 2, 일반설정012, True, False, True)
                 Exit Sub
             End If
@@ -449,23 +449,23 @@ Partial Public Class TIOSHEET
                 oConnection.Close()
             End Try
 
-            ' When aohx(True, False) returns False, aogr runs as the fallback; aohz runs in both
+            ' When F전표열기(True, False) returns False, cb입력구분_SelectedIndexChanged runs as the fallback; F합계줄표시 runs in both
             ' cases.
-            If aohx(True, False) = False Then
-                aogr(New Object(), New EventArgs())
+            If F전표열기(True, False) = False Then
+                cb입력구분_SelectedIndexChanged(New Object(), New EventArgs())
             End If
 
-            aohz()
+            F합계줄표시()
         End If
     End Sub
 
-    Private Sub aomx(sender As Object, e As EventArgs) Handles ctm제품라벨일괄.Click
+    Private Sub ctm제품라벨일괄_Click(sender As Object, e As EventArgs) Handles ctm제품라벨일괄.Click
         ' cfgFWORK 9 opens the label dialog for the whole slip range (-1); any other value goes to
-        ' aoit.
+        ' F바코드라벨발행.
         If cfgFWORK = 9 Then
             aomy(-1)
         Else
-            aoit()
+            F바코드라벨발행()
         End If
     End Sub
 
@@ -495,10 +495,10 @@ Partial Public Class TIOSHEET
         owin.ShowDialog()
     End Sub
 
-    Private Sub aomz(sender As Object, e As EventArgs) Handles ctm초기설정복원.Click
+    Private Sub ctm초기설정복원_Click(sender As Object, e As EventArgs) Handles ctm초기설정복원.Click
 
         ' Clears the stored font name and reapplies the spread font from config. It then clears
-        ' aoct when the stored style number is 0, or aocv otherwise, and calls aoge.
+        ' aoct when the stored style number is 0, or aocv otherwise, and calls F폼크기복원.
         If MsgBox(일반설정065, MsgBoxStyle.YesNo, 일반설정066) = MsgBoxResult.Yes Then
             util.cfg(FORMCONFIG_gt폰트명, "")
             util.fpSpread폰트(fp, fpS, FORMCONFIG_gt폰트명, FORMCONFIG_gt폰트크기)
@@ -508,51 +508,51 @@ Partial Public Class TIOSHEET
             Else
                 util.cfg(aocv, "")
             End If
-            aoge()
+            F폼크기복원()
         End If
     End Sub
 
 
-    Private Sub aona(sender As Object, e As KeyEventArgs) Handles fp.KeyDown
+    Private Sub fp_KeyDown(sender As Object, e As KeyEventArgs) Handles fp.KeyDown
         Dim row As Integer = fpS.ActiveRowIndex
         Dim col As Integer = fpS.ActiveColumnIndex
     End Sub
 
-    Private Sub aonb(sender As Object, e As EventArgs) Handles bt과거품목검색이력.Click
+    Private Sub bt과거품목검색이력_Click(sender As Object, e As EventArgs) Handles bt과거품목검색이력.Click
         ' 최근검색목록만들기 runs before the menu is shown at offset (18, 0) from the button.
         최근검색목록만들기()
         ct최근품목검색열.Show(bt과거품목검색이력, New Point(18, 0))
     End Sub
 
-    Private Sub aonc(sender As Object, e As EventArgs) Handles ctm최근검색1.Click, ctm최근검색2.Click, ctm최근검색3.Click, ctm최근검색4.Click, ctm최근검색5.Click, ctm최근검색6.Click, ctm최근검색7.Click, ctm최근검색8.Click, ctm최근검색9.Click, ctm최근검색10.Click
+    Private Sub ctm최근검색_Click(sender As Object, e As EventArgs) Handles ctm최근검색1.Click, ctm최근검색2.Click, ctm최근검색3.Click, ctm최근검색4.Click, ctm최근검색5.Click, ctm최근검색6.Click, ctm최근검색7.Click, ctm최근검색8.Click, ctm최근검색9.Click, ctm최근검색10.Click
         Dim row As Integer = fpS.ActiveRow.Index
         ' Each history item's Tag is read as a row number. A positive number re-runs that search
-        ' through aond. Otherwise the item text, taken by SUBS from position 8 on, is written into
-        ' the active row's TI_DESC cell, and aojd is called after aodh is cleared.
+        ' through F최근검색재실행. Otherwise the item text, taken by SUBS from position 8 on, is written into
+        ' the active row's TI_DESC cell, and bt품목_Click is called after aodh is cleared.
         Dim nRow As Integer = CInt(drVAL(sender.Tag, True))
 
         If nRow > 0 Then
-            aond(nRow)
+            F최근검색재실행(nRow)
         Else
             aodh = False
             fpS.Cells(row, f.pos(TI_DESC, True, True)).Text = SUBS(sender.Text, 8, 10000000)
-            aojd(sender, e)
+            bt품목_Click(sender, e)
         End If
     End Sub
 
     ''' <summary>
-    ''' Leaves a five-element aofc holding the row number as text in slot 0 and empty strings in the
-    ''' rest, then calls aojd, which reads aofc, with a placeholder sender.
+    ''' Leaves a five-element a최근검색인자 holding the row number as text in slot 0 and empty strings in the
+    ''' rest, then calls bt품목_Click, which reads a최근검색인자, with a placeholder sender.
     ''' </summary>
-    Private Sub aond(ByVal nRow As Integer)
+    Private Sub F최근검색재실행(ByVal nRow As Integer)
 
-        aofc = New String(4) {}
-        aofc(0) = nRow
-        aofc(1) = ""
-        aofc(2) = ""
-        aofc(3) = ""
-        aofc(4) = ""
-        aojd(New Object(), New EventArgs())
+        a최근검색인자 = New String(4) {}
+        a최근검색인자(0) = nRow
+        a최근검색인자(1) = ""
+        a최근검색인자(2) = ""
+        a최근검색인자(3) = ""
+        a최근검색인자(4) = ""
+        bt품목_Click(New Object(), New EventArgs())
     End Sub
 
 End Class

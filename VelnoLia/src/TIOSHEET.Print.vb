@@ -6,11 +6,11 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Filled from the ILEST form's is납품예정일체크 after its dialog closes; only written here.
     ''' </summary>
-    Private aodr As Boolean
+    Private m납품예정일체크 As Boolean
     ''' <summary>
     ''' When True, kinds 1–4, 19, 22 and 23 always go through the ILEST form, titled " 거래명세서".
     ''' </summary>
-    Private aodz As Boolean
+    Private is거래명세서강제 As Boolean
 
     ''' <summary>
     ''' Handles the print button and runs the whole print flow in a fixed order. It checks for a
@@ -19,7 +19,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     ''' printer or statement) or through the TG or external barcode path. Every early Exit Sub
     ''' before SaveData leaves the slip unsaved.
     ''' </summary>
-    Private Sub aois(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래표.Click
+    Private Sub bt거래표_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt거래표.Click
         '거래표 출력 - 거래처원장 
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
             ' Without at least one installed printer nothing is saved or printed.
@@ -45,9 +45,9 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             If (MsgBox("거래명세표 인쇄시 B/L번호를 포함하여 인쇄하시겠습니까?", MsgBoxStyle.YesNo, "초롱리더 앱 전용") = MsgBoxResult.No) Then Me.GoNextRow(True, True) : Exit Sub
         End If
         If Me.mUpdate Then
-            ' Only an edited slip (mUpdate) is checked against the closing date; a False from aoia
+            ' Only an edited slip (mUpdate) is checked against the closing date; a False from F날짜규칙점검
             ' stops before saving.
-            If (Not aoia((util.CTOD(Me.mDate)))) Then
+            If (Not F날짜규칙점검((util.CTOD(Me.mDate)))) Then
                 Call util.SIGN("처리기준 마감일자 보다 이전의 확인된 계정자료가 존재 합니다. 청구월 마감 또는 재무마감 해제후 처리하십시요.", 2, "처리기준 마감체크요청", True, False, True)
                 Exit Sub
             End If
@@ -70,7 +70,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         End If
         Dim maxrow As Integer
         Dim OB As String = lb전잔액값.Text
-        ' One connection serves the reload, EditMode, the issue record and aohy, and it is closed
+        ' One connection serves the reload, EditMode, the issue record and F전표합계표시, and it is closed
         ' before any dialog opens.
         Dim cn As OleDbConnection = New OleDbConnection(config.ConnStr)
         cn.Open()
@@ -89,7 +89,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 Me.fpS.Cells(0, 0, maxrow - 1, Me.fpS.ColumnCount - 1).Locked = True
             End If
         End If
-        Me.aohy(cn) : cn.Close() : config.Page = 0
+        Me.F전표합계표시(cn) : cn.Close() : config.Page = 0
 
         Dim BARCODEPRT_TF As Boolean = True
         Dim is미니프린터Ok As Boolean = False
@@ -140,7 +140,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
 
         ' 거래명세서 (02) 미니프린트 출력에 따른 수정(기본 계정 바코드 출력)
         ' 금고/금전 출력
-        If is미니프린터Ok Or Me.InWorkKind = 13 Or Me.InWorkKind = 14 Or Me.InWorkKind = 21 Or (config.cfgFWORK = 38 And Me.InWorkKind = 3 And config.cfgFG_CD_MENU = 1) Or (Me.aodz AndAlso util.ASCAN({1, 2, 3, 4, 19, 22, 23}, Me.InWorkKind) > -1) Then
+        If is미니프린터Ok Or Me.InWorkKind = 13 Or Me.InWorkKind = 14 Or Me.InWorkKind = 21 Or (config.cfgFWORK = 38 And Me.InWorkKind = 3 And config.cfgFG_CD_MENU = 1) Or (Me.is거래명세서강제 AndAlso util.ASCAN({1, 2, 3, 4, 19, 22, 23}, Me.InWorkKind) > -1) Then
             Dim TIT전표비고 As String = ""
             If Me.InWorkKind = 2 Then
                 TIT전표비고 = util.SPACE(5) & "☞ B/L번호가 포함된 거래명세표"
@@ -158,7 +158,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             fu.al미니프린터_인쇄정보 = ILUTIL.F미니프린터_인쇄정보(ISOK, Me)
             '151001 추가 - 외부카드
             fu.mCust = Me.mCust : fu.mCustName = Me.mCustName : fu.mJi = Me.mJi : fu.mJiName = Me.mJiName
-            If Me.aodz Then
+            If Me.is거래명세서강제 Then
                 fu.InWork = " 거래명세서"
 
                 ' For these kinds the partner printed as customer is mJi instead of mCust.
@@ -206,7 +206,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 If util.cfg숫자("cfg_b계정인쇄_entercall", True, "") = 0 Then
                     Me.GoNextRow(True, True)
                 Else
-                    Me.aoif(False)
+                    Me.F신규전표준비(False)
                 End If
                 ' Keeps the mini-printer path from also reaching the direct-print or dialog code
                 ' below.
@@ -221,7 +221,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 ' With the dialog, the issue is logged only if the user finished printing in
                 ' ILEST.
                 BARCODEPRT_TF = fu.is인쇄완료버튼
-                aodr = fu.is납품예정일체크
+                m납품예정일체크 = fu.is납품예정일체크
             End If
             Me.aoiu(BARCODEPRT_TF)
             '-----------------------------------------------------------------------------------------
@@ -235,7 +235,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                     Me.aomy(Me.mJunNo)
                     Exit Sub
                 End If
-                Me.aoit()
+                Me.F바코드라벨발행()
             Else
                 BARCODEPRT_TF = Me.OilUtil.TGPR인쇄(False, False)
             End If
@@ -243,7 +243,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             If util.cfg숫자("cfg_b계정인쇄_entercall", True, "") = 0 Then
                 Me.GoNextRow(True, True)
             Else
-                Me.aoif(False)
+                Me.F신규전표준비(False)
             End If
             config.x스프레드_키_무력화요청 = True
         End If
@@ -256,7 +256,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Dim CUST As Integer = Me.mCust
         ' Unlike the call in the click handler, this one passes False as its last argument.
         If is인쇄완료 Then Call VatUtil.F거래표발행기록(cn, Me.mDate, CUST, Me.mJunNo, Me.mSa, Me.InWorkKind, False)
-        Me.aohy(cn)
+        Me.F전표합계표시(cn)
         cn.Close()
         If is인쇄완료 Then
             Me.bt거래표.Text = util.STRT(bt거래표.Text, "(인쇄)", "")
@@ -269,7 +269,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     ''' Builds one barcode label entry per eligible slip row and opens the BARCODE dialog. When any
     ''' row is selected, only selected rows count; otherwise every row with 품목 above 0 does.
     ''' </summary>
-    Private Sub aoit()
+    Private Sub F바코드라벨발행()
         Dim b As New BARCODE
         Dim sItemcode As String : Dim s거리 As String
         Dim 적요 As String : Dim TG컬럼순서 As String : Dim ITCNT As Integer

@@ -187,11 +187,11 @@ Partial Public Class TIOSHEET
             Case Keys.F3
                 If bt부가세.Enabled Then ToolStrip1.Focus() : bt부가세_Click(sender, e)
             Case Keys.F4
-                If bt입출금.Enabled Then ToolStrip1.Focus() : aojt(sender, e)
+                If bt입출금.Enabled Then ToolStrip1.Focus() : bt입출금_Click(sender, e)
             Case Keys.F5
                 ' F5 is marked handled even when bt거래표 is disabled.
                 e.Handled = True
-                If bt거래표.Enabled Then ToolStrip1.Focus() : aois(sender, e)
+                If bt거래표.Enabled Then ToolStrip1.Focus() : bt거래표_Click(sender, e)
             Case Keys.F6
                 If bt세금서.Enabled Then ToolStrip1.Focus() : bt세금서_Click(sender, e)
             Case Keys.F7

@@ -5,18 +5,18 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' Shared handler for many context-menu items and two buttons; the sender's Name picks the
-    ''' action inside ctmWORK. The active row and column are read before ctmWORK runs, so aokl
-    ''' receives the cell that was active at the click even if ctmWORK moves the selection. aokl
+    ''' action inside ctmWORK. The active row and column are read before ctmWORK runs, so F셀편집이동
+    ''' receives the cell that was active at the click even if ctmWORK moves the selection. F셀편집이동
     ''' runs only when aody is true, and any exception it raises is discarded.
     ''' </summary>
-    Private Sub aojo(pSender As Object, pE As EventArgs) Handles ctm거래처최근거래.Click, ctm품목최근거래.Click, ctm거래처품목최근거래.Click, ctm거래처조회.Click, ctm품목조회.Click, ctm품목수정.Click, ctm거래처원장.Click, ctm품목원장.Click, ctm대체거래처원장.Click, ctm대체거래처조회.Click, ctm대체거래처수정.Click, ctm대체거래처품목최근거래.Click, ctm대체거래처최근거래.Click, bt비고1.Click, bt비고2.Click, ctm거래처수정.Click, ctmSMS거래처.Click, ctmSMS대체거래처.Click, ctmSMS영업.Click, bt거래처비고제목.Click, ctm연간거래현황.Click, ctm연간거래현황대체.Click, ctm사원조회.Click, ctm사원수정.Click, ctm입력시각조회.Click, ctmLOT조회.Click
+    Private Sub ctmWORK_Click(pSender As Object, pE As EventArgs) Handles ctm거래처최근거래.Click, ctm품목최근거래.Click, ctm거래처품목최근거래.Click, ctm거래처조회.Click, ctm품목조회.Click, ctm품목수정.Click, ctm거래처원장.Click, ctm품목원장.Click, ctm대체거래처원장.Click, ctm대체거래처조회.Click, ctm대체거래처수정.Click, ctm대체거래처품목최근거래.Click, ctm대체거래처최근거래.Click, bt비고1.Click, bt비고2.Click, ctm거래처수정.Click, ctmSMS거래처.Click, ctmSMS대체거래처.Click, ctmSMS영업.Click, bt거래처비고제목.Click, ctm연간거래현황.Click, ctm연간거래현황대체.Click, ctm사원조회.Click, ctm사원수정.Click, ctm입력시각조회.Click, ctmLOT조회.Click
         Dim pROW, pCOL As Integer
         pROW = fpS.ActiveRowIndex
         pCOL = fpS.ActiveColumnIndex
         OilUtil.ctmWORK(pSender.Name)
         Try
             If aody Then
-                aokl(pROW, pCOL)
+                F셀편집이동(pROW, pCOL)
             End If
         Catch ex As Exception
 
@@ -24,25 +24,25 @@ Partial Public Class TIOSHEET
     End Sub
 
     ''' <summary>
-    ''' Canceling the recent-trade lookup and the other-cancel item (aojs) both end in the same
+    ''' Canceling the recent-trade lookup and the other-cancel item (ctm기타취소_Click) both end in the same
     ''' GoNextRow(True, True) call.
     ''' </summary>
-    Private Sub aojp(pSender As Object, pE As EventArgs) Handles ctm최근거래취소.Click
+    Private Sub ctm최근거래취소_Click(pSender As Object, pE As EventArgs) Handles ctm최근거래취소.Click
         GoNextRow(True, True)
     End Sub
     ''' <summary>
     ''' Set-sale entry is opened with the fixed arguments True, 0, an empty string and 1.
     ''' </summary>
-    Private Sub aojq(pSender As Object, pE As EventArgs) Handles ctm셋트판매.Click
+    Private Sub ctm셋트판매_Click(pSender As Object, pE As EventArgs) Handles ctm셋트판매.Click
         OilUtil.F셋트판매(True, 0, "", 1)
     End Sub
     ''' <summary>
     ''' Order history is handled entirely by OilUtil.ctm주문내역; nothing from this form is passed in.
     ''' </summary>
-    Private Sub aojr(pSender As Object, pE As EventArgs) Handles ctm주문내역.Click
+    Private Sub ctm주문내역_Click(pSender As Object, pE As EventArgs) Handles ctm주문내역.Click
         OilUtil.ctm주문내역()
     End Sub
-    Private Sub aojs(pSender As Object, pE As EventArgs) Handles ctm기타취소.Click
+    Private Sub ctm기타취소_Click(pSender As Object, pE As EventArgs) Handles ctm기타취소.Click
         GoNextRow(True, True)
     End Sub
 
@@ -60,22 +60,22 @@ Partial Public Class TIOSHEET
 
         Dim mDAE, mEA, mBOO, mQTY, mVAT As Decimal
         Dim mSABUN, mCUN, mITEMKEY, mGBN, mVAL As Integer
-        ' In full-entry mode each logical row spans two grid rows, so aoju gives the pair count
-        ' and aojv maps each pair to its first grid row, where every field below is read.
-        For cnt As Integer = 0 To aoju() - 1
-            mGBN = fpS.Cells(aojv(cnt), f.pos("거분", True, True)).Value
-            mSABUN = fpS.Cells(aojv(cnt), f.pos("사번", True, True)).Value
-            mCUN = fpS.Cells(aojv(cnt), f.pos("거래처", True, True)).Value
-            mITEMKEY = fpS.Cells(aojv(cnt), f.pos("품목코드", True, True)).Value
-            mEA = fpS.Cells(aojv(cnt), f.pos("부번", True, True)).Value
+        ' In full-entry mode each logical row spans two grid rows, so F논리행수 gives the pair count
+        ' and F논리행첫줄 maps each pair to its first grid row, where every field below is read.
+        For cnt As Integer = 0 To F논리행수() - 1
+            mGBN = fpS.Cells(F논리행첫줄(cnt), f.pos("거분", True, True)).Value
+            mSABUN = fpS.Cells(F논리행첫줄(cnt), f.pos("사번", True, True)).Value
+            mCUN = fpS.Cells(F논리행첫줄(cnt), f.pos("거래처", True, True)).Value
+            mITEMKEY = fpS.Cells(F논리행첫줄(cnt), f.pos("품목코드", True, True)).Value
+            mEA = fpS.Cells(F논리행첫줄(cnt), f.pos("부번", True, True)).Value
             ' 수량 is parsed from the cell text through util.drVAL, while the other fields use cell
             ' values; mBOO feeds only the box-stock total.
-            mBOO = util.drVAL(fpS.Cells(aojv(cnt), f.pos("수량", True, True)).Text, True)
-            mQTY = fpS.Cells(aojv(cnt), f.pos("단가", True, True)).Value
-            mDAE = fpS.Cells(aojv(cnt), f.pos("대금", True, True)).Value
-            mVAT = fpS.Cells(aojv(cnt), f.pos("부가세", True, True)).Value
+            mBOO = util.drVAL(fpS.Cells(F논리행첫줄(cnt), f.pos("수량", True, True)).Text, True)
+            mQTY = fpS.Cells(F논리행첫줄(cnt), f.pos("단가", True, True)).Value
+            mDAE = fpS.Cells(F논리행첫줄(cnt), f.pos("대금", True, True)).Value
+            mVAT = fpS.Cells(F논리행첫줄(cnt), f.pos("부가세", True, True)).Value
 
-            mVAL = fpS.Cells(aojv(cnt), f.pos("제품과세구분", True, True)).Value
+            mVAL = fpS.Cells(F논리행첫줄(cnt), f.pos("제품과세구분", True, True)).Value
 
             ' The item count includes only rows with a positive item key that is not in
             ' config.x특수목적_비품목코드 and whose 거분 is not 98 or 99.
@@ -242,13 +242,13 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Applies one row's effect to the running totals. Every amount passes through ILUTIL.BUHO with
     ''' pWORK, so the same row rules yield a contribution signed for the edit in hand. mSel is a
-    ''' logical row index, mapped to a grid row by aojv.
+    ''' logical row index, mapped to a grid row by F논리행첫줄.
     ''' </summary>
     Public Sub SCR_SUM(pWORK As String, mSel As Integer)
         If X회원 Then Exit Sub
         ' Outside full-entry mode, editing one of the last two grid rows calls Row증가 first, before
         ' the check below can exit.
-        If Not is전체입력 AndAlso mSel >= fpS.RowCount - 2 Then Row증가(aodn, True)
+        If Not is전체입력 AndAlso mSel >= fpS.RowCount - 2 Then Row증가(m라인증가수, True)
         ' Here a zero result skips every total for the row, whereas the full recalculation checks
         ' this value only for the weight.
         If drAT("포장수량부가세별도", fpS.ColumnHeader.Cells(0, f.pos("부가세", True, True)).Text, False) = 0 Then Exit Sub
@@ -257,17 +257,17 @@ Partial Public Class TIOSHEET
         Dim mSABUN, mCUN, mITEMKEY, mGBN, mVAL As Integer
         Dim mDAE, mEA, mBOO, mQTY, mVAT As Decimal
 
-        mGBN = fpS.Cells(aojv(mSel), f.pos("거분", True, True)).Value
-        mSABUN = fpS.Cells(aojv(mSel), f.pos("사번", True, True)).Value
-        mCUN = fpS.Cells(aojv(mSel), f.pos("거래처", True, True)).Value
-        mITEMKEY = fpS.Cells(aojv(mSel), f.pos("품목코드", True, True)).Value
-        mEA = fpS.Cells(aojv(mSel), f.pos("부번", True, True)).Value
-        mBOO = util.drVAL(fpS.Cells(aojv(mSel), f.pos("수량", True, True)).Text, True)
-        mQTY = fpS.Cells(aojv(mSel), f.pos("단가", True, True)).Value
-        mDAE = fpS.Cells(aojv(mSel), f.pos("대금", True, True)).Value
-        mVAT = fpS.Cells(aojv(mSel), f.pos("부가세", True, True)).Value
+        mGBN = fpS.Cells(F논리행첫줄(mSel), f.pos("거분", True, True)).Value
+        mSABUN = fpS.Cells(F논리행첫줄(mSel), f.pos("사번", True, True)).Value
+        mCUN = fpS.Cells(F논리행첫줄(mSel), f.pos("거래처", True, True)).Value
+        mITEMKEY = fpS.Cells(F논리행첫줄(mSel), f.pos("품목코드", True, True)).Value
+        mEA = fpS.Cells(F논리행첫줄(mSel), f.pos("부번", True, True)).Value
+        mBOO = util.drVAL(fpS.Cells(F논리행첫줄(mSel), f.pos("수량", True, True)).Text, True)
+        mQTY = fpS.Cells(F논리행첫줄(mSel), f.pos("단가", True, True)).Value
+        mDAE = fpS.Cells(F논리행첫줄(mSel), f.pos("대금", True, True)).Value
+        mVAT = fpS.Cells(F논리행첫줄(mSel), f.pos("부가세", True, True)).Value
 
-        mVAL = fpS.Cells(aojv(mSel), f.pos("제품과세구분", True, True)).Value
+        mVAL = fpS.Cells(F논리행첫줄(mSel), f.pos("제품과세구분", True, True)).Value
 
         If mITEMKEY > 0 AndAlso Array.IndexOf(config.x특수목적_비품목코드, mITEMKEY) = -1 Then
             If mGBN <> 99 AndAlso mGBN <> 98 Then
@@ -409,7 +409,7 @@ Partial Public Class TIOSHEET
     ''' dialog triggers bt저장_Click. The active row is captured first because F삭제 uses it afterwards
     ''' when 승인취소_성공_전표삭제요청 is set.
     ''' </summary>
-    Private Sub aojt(pSender As Object, pE As EventArgs) Handles bt입출금.Click
+    Private Sub bt입출금_Click(pSender As Object, pE As EventArgs) Handles bt입출금.Click
         Dim mROW As Integer
         is전표저장요청 = False
         mROW = fpS.ActiveRowIndex
@@ -427,10 +427,10 @@ Partial Public Class TIOSHEET
         End If
 
 
-        ' The print flag is cleared after aois runs, so a later payment entry prints only if it is
+        ' The print flag is cleared after bt거래표_Click runs, so a later payment entry prints only if it is
         ' requested again.
         If is입금창_미니프린터인쇄요청 Then
-            aois(pSender, pE)
+            bt거래표_Click(pSender, pE)
             is입금창_미니프린터인쇄요청 = False
         End If
 
@@ -439,23 +439,23 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Counts logical rows: half the grid rows in full-entry mode, all of them otherwise.
     ''' </summary>
-    Private Function aoju() As Integer
-        If is전체입력 Then aoju = fpS.RowCount / 2 Else aoju = fpS.RowCount
+    Private Function F논리행수() As Integer
+        If is전체입력 Then F논리행수 = fpS.RowCount / 2 Else F논리행수 = fpS.RowCount
     End Function
 
     ''' <summary>
     ''' First grid row of a logical row: index 3 maps to row 6 in full-entry mode and stays 3
     ''' otherwise.
     ''' </summary>
-    Private Function aojv(pIndex As Integer) As Integer
-        If is전체입력 Then aojv = pIndex * 2 Else aojv = pIndex
+    Private Function F논리행첫줄(pIndex As Integer) As Integer
+        If is전체입력 Then F논리행첫줄 = pIndex * 2 Else F논리행첫줄 = pIndex
     End Function
     ''' <summary>
     ''' Second grid row of the pair: index 3 maps to row 7 in full-entry mode; otherwise it is the
-    ''' same row as aojv.
+    ''' same row as F논리행첫줄.
     ''' </summary>
-    Private Function aojw(pIndex As Integer) As Integer
-        If is전체입력 Then aojw = pIndex * 2 + 1 Else aojw = pIndex
+    Private Function F논리행둘째줄(pIndex As Integer) As Integer
+        If is전체입력 Then F논리행둘째줄 = pIndex * 2 + 1 Else F논리행둘째줄 = pIndex
     End Function
 
     ''' <summary>

@@ -2,17 +2,17 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
 
 
     ''' <summary>
-    ''' aodt, declared on the same line, must be True together with mSa &gt; 0 for aogw to run the
+    ''' aodt, declared on the same line, must be True together with mSa &gt; 0 for F행금액계산 to run the
     ''' staff commission step.
     ''' </summary>
     Public OilUtil As Cilutil : Private aodt As Boolean
     ''' <summary>
-    ''' aogw sets this to True after it hands the row to OilUtil.F셋트판매.
+    ''' F행금액계산 sets this to True after it hands the row to OilUtil.F셋트판매.
     ''' </summary>
-    Private aoeq As Boolean
+    Private is셋트판매처리 As Boolean
 
     ''' <summary>
-    ''' aogz passes this to OilUtil.s7n39윈텍, while aogw passes an empty string.
+    ''' aogz passes this to OilUtil.s7n39윈텍, while F행금액계산 passes an empty string.
     ''' </summary>
     Private aoeb As String
     ''' <summary>
@@ -20,7 +20,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     ''' gets amounts from ILUTIL.make금액부가세 and writes them back formatted, then runs the stock,
     ''' commission and set-sale steps; aoha calls it before choosing the next column.
     ''' </summary>
-    Private Sub aogw()
+    Private Sub F행금액계산()
 
         Dim mCode As String
         Dim mComp As Integer, mOutBuyJa As Integer
@@ -40,11 +40,11 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         TOTPR = util.drVAL(fpS.Cells(mRow, f.pos("총금액", True, True)).Text, True)
 
 
-        ' With no item in the row, control goes to aokl on the item column and nothing is
+        ' With no item in the row, control goes to F셀편집이동 on the item column and nothing is
         ' recalculated.
-        If mComp = 0 Then Call aokl(mRow, f.pos("품목", True, True)) : Exit Sub
+        If mComp = 0 Then Call F셀편집이동(mRow, f.pos("품목", True, True)) : Exit Sub
         mItemUnit = CInt(ItemUT.ItemRead("판매자", mComp, False, False))
-        ' Captured before any conversion so aomg can later compare the recalculated price, amount,
+        ' Captured before any conversion so F수량금액다름 can later compare the recalculated price, amount,
         ' VAT and total against what the user entered.
         Dim mOriOneItem() As Decimal = {xDanga, mGumAmt, mSepAmt, TOTPR}
         ' The 수량 cell value is read through CInt, so only whole values 2 or 4 select this branch,
@@ -162,9 +162,9 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         fpS.Cells(mRow, f.pos("부가세", True, True)).Text = util.TRG(mSepAmt, config.xxPICGUM, "부가세").TrimStart
 
         fpS.Cells(mRow, f.pos("총금액", True, True)).Text = util.TRG(TOTPR, config.xxPICVAT, "총금액").TrimStart
-        ' The row is flagged "수정" only when aomg returns True for the snapshot against the new
+        ' The row is flagged "수정" only when F수량금액다름 returns True for the snapshot against the new
         ' values.
-        If aomg(mOriOneItem, xDanga, mGumAmt, mSepAmt, TOTPR) = True Then  ' 수정유무 파악
+        If F수량금액다름(mOriOneItem, xDanga, mGumAmt, mSepAmt, TOTPR) = True Then  ' 수정유무 파악
             mUpdate = True
             fpS.Cells(mRow, f.pos("", True, True)).Text = "수정"
             ' The unit-column record is refreshed again only when the 단가 column header text
@@ -188,7 +188,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             ' Units ending in ";" are excluded from set-sale handling.
             If Not util.drRIGHT(mBS, 1) = ";" Then
                 OilUtil.F셋트판매(True, 0, "", 1)
-                aoeq = True
+                is셋트판매처리 = True
             End If
         End If
 
@@ -230,15 +230,15 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         ' In work mode 38 the spec text is saved and input always goes to 수량.
         If config.cfgFWORK = 38 Then
             Me.aoec = fpS.Cells(mRow, f.pos("품목사양", True, True)).Text
-            Call aokl(mRow, f.pos("수량", True, True))
+            Call F셀편집이동(mRow, f.pos("수량", True, True))
         ElseIf Not aojf(mRow, f.pos("수량", True, True)) Then
-            Call aokl(mRow, f.pos("수량", True, True))
+            Call F셀편집이동(mRow, f.pos("수량", True, True))
         ElseIf Not aojf(mRow, f.pos("단가", True, True)) Then
-            Call aokl(mRow, f.pos("단가", True, True))
+            Call F셀편집이동(mRow, f.pos("단가", True, True))
         ElseIf Not aojf(mRow, f.pos("단가 2", True, True)) Then
-            Call aokl(mRow, f.pos("단가 2", True, True))
+            Call F셀편집이동(mRow, f.pos("단가 2", True, True))
         ElseIf Not aojf(mRow, f.pos("총금액", True, True)) Then
-            Call aokl(mRow, f.pos("총금액", True, True))
+            Call F셀편집이동(mRow, f.pos("총금액", True, True))
         ElseIf Not aojf(mRow, f.pos("품목사양", True, True)) Then
             Call aohg(False)
 
@@ -279,29 +279,29 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 OilUtil.s7n39윈텍(mRow, aoeb)
                 GF_DISP(mRow, True, True)
                 If config.cfgFWORK = 38 Then
-                    Call aokl(mRow, f.pos("품목코드", True, True))
+                    Call F셀편집이동(mRow, f.pos("품목코드", True, True))
                 Else
-                    Call aokl(mRow, f.pos("수량", True, True))
+                    Call F셀편집이동(mRow, f.pos("수량", True, True))
                 End If
             End If
         End If
     End Sub
     ''' <summary>
-    ''' Recalculates the row through aogw, then picks the next input column with the same fallback
+    ''' Recalculates the row through F행금액계산, then picks the next input column with the same fallback
     ''' chain as aogy.
     ''' </summary>
     Private Sub aoha()
         Dim mRow As Integer
         mRow = fpS.ActiveRowIndex
-        Call aogw()
+        Call F행금액계산()
 
         ' 수량2 is chosen only outside mode 38, when cfgFJUNINP5 is 5 or 6.
         If config.cfgFWORK <> 38 AndAlso Not aojf(mRow, f.pos("수량", True, True)) AndAlso util.ASCAN(New Integer() {5, 6}, config.cfgFJUNINP5) > -1 Then
-            Call aokl(mRow, f.pos("수량2", True, True))
+            Call F셀편집이동(mRow, f.pos("수량2", True, True))
         ElseIf Not aojf(mRow, f.pos("수량", True, True)) Then
-            Call aokl(mRow, f.pos("수량", True, True))
+            Call F셀편집이동(mRow, f.pos("수량", True, True))
         ElseIf Not aojf(mRow, f.pos("단가", True, True)) Then
-            Call aokl(mRow, f.pos("단가", True, True))
+            Call F셀편집이동(mRow, f.pos("단가", True, True))
         ElseIf Not aojf(mRow, f.pos("품목사양", True, True)) Then
             Call aohg(False)
 
@@ -323,18 +323,18 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Dim mRow, mComp As Integer
         mRow = fpS.ActiveRowIndex
         mComp = CInt(fpS.Cells(mRow, f.pos("품목", True, True)).Value)
-        ' Without an item, control goes to aokl on the item column and the rest of the method is
+        ' Without an item, control goes to F셀편집이동 on the item column and the rest of the method is
         ' skipped.
-        If mComp = 0 Then Call aokl(mRow, f.pos("품목", True, True)) : Exit Sub
+        If mComp = 0 Then Call F셀편집이동(mRow, f.pos("품목", True, True)) : Exit Sub
         GF_DISP(mRow, True, True)
 
         If config.cfgFWORK = 38 Then
             Me.aoed = fpS.Cells(mRow, f.pos("품목사양", True, True)).Text
-            Call aokl(mRow, f.pos("수량", True, True))
+            Call F셀편집이동(mRow, f.pos("수량", True, True))
         ElseIf Not aojf(mRow, f.pos("수량", True, True)) Then
-            Call aokl(mRow, f.pos("수량", True, True))
+            Call F셀편집이동(mRow, f.pos("수량", True, True))
         ElseIf Not aojf(mRow, f.pos("단가", True, True)) Then
-            Call aokl(mRow, f.pos("단가", True, True))
+            Call F셀편집이동(mRow, f.pos("단가", True, True))
         Else
             Call aohg(False)
 

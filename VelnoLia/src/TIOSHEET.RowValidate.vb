@@ -14,9 +14,9 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Validates the active row after a price edit: reads its cells, runs the unit price through
     ''' ILUTIL.BISEL with the row's tax number, then rewrites kind, price, quantity, totals and
-    ''' employee before GF_DISP redraws the row and aokl picks the next cell.
+    ''' employee before GF_DISP redraws the row and F셀편집이동 picks the next cell.
     ''' </summary>
-    Private Sub aojb()
+    Private Sub F단가입력검증()
 
         Dim mValue, mSing, mJong As Integer
         Dim mDan, mPrc, mGum, mVat As Decimal
@@ -54,8 +54,8 @@ Partial Public Class TIOSHEET
         ' Convert.ToInt32 rounds a Decimal half to even before BISEL sees it, so 12.5 is passed as
         ' 12 and 13.5 as 14.
         mDan = ILUTIL.BISEL(Convert.ToInt32(mDan), mTaxNo)
-        ' A zero price leaves the row unchanged and sends aokl back to 발주코드 at once.
-        If mDan = 0 Then aokl(curRow, f.pos("발주코드", True, True)) : Exit Sub
+        ' A zero price leaves the row unchanged and sends F셀편집이동 back to 발주코드 at once.
+        If mDan = 0 Then F셀편집이동(curRow, f.pos("발주코드", True, True)) : Exit Sub
         fpS.Cells(curRow, f.pos("전표", True, True)).Value = mJunNo
         ' Examples: 사Cod 5 with 입고방법 1 gives InWorkKind; 사Cod 5 with any other value gives 8; 사Cod
         ' 0 or less gives 7.
@@ -90,11 +90,11 @@ Partial Public Class TIOSHEET
         End If
         mUpdate = True
         GF_DISP(curRow, True, True)
-        ' Or evaluates both sides, and either condition sends aokl to 사번 instead of 발주코드.
+        ' Or evaluates both sides, and either condition sends F셀편집이동 to 사번 instead of 발주코드.
         If InWorkKind = 8 Or mSing = 1 Then '중복건은 사원 코드 입력하고 시작
-            aokl(curRow, f.pos("사번", True, True))
+            F셀편집이동(curRow, f.pos("사번", True, True))
         Else
-            aokl(curRow, f.pos("발주코드", True, True))
+            F셀편집이동(curRow, f.pos("발주코드", True, True))
         End If
     End Sub
 
@@ -102,7 +102,7 @@ Partial Public Class TIOSHEET
     ''' Handles a barcode edit on the active row: an empty barcode resets the code, name, stock and
     ''' quantity, and any other barcode goes to G_EDIT to find a code and name.
     ''' </summary>
-    Private Sub aojc()
+    Private Sub F바코드입력처리()
 
         Dim mValue, mSing, mJong As Integer
         Dim mBar As String
@@ -131,7 +131,7 @@ Partial Public Class TIOSHEET
             fpS.Cells(curRow, f.pos("수량", True, True)).Text = util.TRA(0, config.xxPICPR, "", -1, -1).TrimStart
             fpS.Cells(curRow, f.pos("재고조회", True, True)).Text = ""
             GF_DISP(curRow, True, True)
-            aokl(curRow, f.pos("발주코드", True, True))
+            F셀편집이동(curRow, f.pos("발주코드", True, True))
         Else
             Dim mSS() As String
             ' G_EDIT receives the aodg value from before this call, because aodg is set to True
@@ -168,7 +168,7 @@ Partial Public Class TIOSHEET
             fpS.Cells(curRow, f.pos("재고", True, True)).Value = mJong
             fpS.Cells(curRow, f.pos("수량", True, True)).Text = (util.TRA(mJong, config.xxPICPR, "", -1, -1)).TrimStart
             GF_DISP(curRow, True, True)
-            aokl(curRow, f.pos("발주코드", True, True))
+            F셀편집이동(curRow, f.pos("발주코드", True, True))
         End If
     End Sub
 End Class

@@ -91,7 +91,7 @@ Partial Public Class TIOSHEET
         ' Without is현위치그대로, GoEmptyRow receives the search start mT2. It uses mT2 only when it
         ' lies inside the grid and otherwise falls back to EmptyRow.
         If is현위치그대로 Then
-            aokl(nEmptyRow, mCol)
+            F셀편집이동(nEmptyRow, mCol)
         Else
             GoEmptyRow(mT2)
         End If
@@ -127,7 +127,7 @@ Partial Public Class TIOSHEET
                 fpS.Cells(mT2, f.pos(수주번호, True, True)).Text = m기본수주번호
             End If
 
-            aokl(mT2, f.pos(품목코드, True, True))
+            F셀편집이동(mT2, f.pos(품목코드, True, True))
         Else
 
             ' Defaults are written only while the row's 창고코드 is still blank. cfgFJUNINP3 picks
@@ -142,7 +142,7 @@ Partial Public Class TIOSHEET
 
             End If
 
-            aokl(mT2, f.pos(품목코드, True, True))
+            F셀편집이동(mT2, f.pos(품목코드, True, True))
         End If
 
     End Sub

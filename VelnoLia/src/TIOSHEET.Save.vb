@@ -59,24 +59,24 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         ' marker text. In full entry this happens for the two InWork전체입력 modes when the fee is
         ' above 0, or for a row that has a record or tax kind but no sequence yet.
         If is전체입력 Then '전체입력에서 부가세구분 비었을때
-            For r = 0 To aoju() - 1
-                BeText = fpS.Cells(aojv(r), f.pos(GetText(3368292), True, True)).Text
+            For r = 0 To F논리행수() - 1
+                BeText = fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368292), True, True)).Text
 
-                iOrd = CInt(fpS.Cells(aojv(r), f.pos(GetText(3368304), True, True)).Value)
-                iJun = CInt(fpS.Cells(aojv(r), f.pos(GetText(3368320), True, True)).Value)
-                iRec = CInt(fpS.Cells(aojv(r), f.pos(GetText(3368330), True, True)).Value)
-                iFee = CInt(fpS.Cells(aojv(r), f.pos(GetText(3368348), True, True)).Value)
+                iOrd = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368304), True, True)).Value)
+                iJun = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368320), True, True)).Value)
+                iRec = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368330), True, True)).Value)
+                iFee = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368348), True, True)).Value)
                 If (InWork전체입력 = GetText(3368360) Or InWork전체입력 = GetText(3368368)) AndAlso (iFee > 0) AndAlso iOrd <> r + 1 Then
-                    fpS.Cells(aojv(r), f.pos(GetText(3368376), True, True)).Text = (r + 1)
-                    fpS.Cells(aojv(r), f.pos(GetText(3368392), True, True)).Text = GetText(3368404)
+                    fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368376), True, True)).Text = (r + 1)
+                    fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368392), True, True)).Text = GetText(3368404)
                 ElseIf ((iRec > 0 Or BeText <> "") And (iOrd = 0)) Then '변경일때 '(예제 14.02.20_29P)
-                    fpS.Cells(aojv(r), f.pos(GetText(3368420), True, True)).Text = (r + 1)
-                    fpS.Cells(aojv(r), f.pos(GetText(3368436), True, True)).Text = GetText(3368448)
+                    fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368420), True, True)).Text = (r + 1)
+                    fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368436), True, True)).Text = GetText(3368448)
                 End If
             Next r
         Else
-            For r = 0 To aoju() - 1
-                ' This loop indexes fpS rows by r directly, not through aojv.
+            For r = 0 To F논리행수() - 1
+                ' This loop indexes fpS rows by r directly, not through F논리행첫줄.
                 If fpS.Cells(r, f.pos(GetText(3368464), True, True)).Value > 0 AndAlso fpS.Cells(r, f.pos(GetText(3368476), True, True)).Value <> (r + 1) Then
                     fpS.Cells(r, f.pos(GetText(3368492), True, True)).Text = (r + 1)
                     fpS.Cells(r, f.pos(GetText(3368508), True, True)).Text = GetText(3368520)
@@ -89,10 +89,10 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         ' The minimum-price check runs only when ChkPass returns False for permission 36.
         If config.ChkPass(GetText(3368536), 36, "") = False Then '단가에누리금액보기( 처리결과 : 성공(True),실패(False
 
-            For r = 0 To aoju() - 1
-                iFee = CInt(fpS.Cells(aojv(r), f.pos(GetText(3368544), True, True)).Value)
-                iW_CHA = CInt(fpS.Cells(aojv(r), f.pos(GetText(3368556), True, True)).Value)
-                dEARR = CDec(fpS.Cells(aojv(r), f.pos(GetText(3368568), True, True)).Value)
+            For r = 0 To F논리행수() - 1
+                iFee = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368544), True, True)).Value)
+                iW_CHA = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368556), True, True)).Value)
+                dEARR = CDec(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3368568), True, True)).Value)
 
 
                 ' Rows with no item, or with an item in the special-purpose list, skip the check.
@@ -183,8 +183,8 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         ' so every line is new.
         Dim Be변경 As Boolean = True '변경일때 '(예제 14.02.20_29P)
         If aDelete.Count = 0 Then
-            For r = 0 To aoju() - 1
-                iRec = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369010), True, True)).Value)
+            For r = 0 To F논리행수() - 1
+                iRec = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369010), True, True)).Value)
                 If iRec > 0 Then
                     Be변경 = False
                     Exit For
@@ -204,25 +204,25 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 jm = F신규번호(ACN, mDate, "", "", True)
                 MsgBox(GetText(3369156) & mJunNo & GetText(3369166) & jm & GetText(3369226), MsgBoxStyle.Information, GetText(3369248))
                 mJunNo = F신규번호(ACN, mDate, "", "", True)
-                ' aodi is True only while the number control is updated and GoNextRow runs.
-                aodi = True
+                ' is전표번호복원중 is True only while the number control is updated and GoNextRow runs.
+                is전표번호복원중 = True
                 With UpDownNO
                     .Value = mJunNo
                     .Text = mJunNo
                 End With
                 GoNextRow(True, True)
-                aodi = False
+                is전표번호복원중 = False
                 F전표보호(ACN, False)
                 ' Every visible row gets the new slip number, so the inserts below write the
                 ' renumbered slip.
-                For r = 0 To aoju() - 1
-                    fpS.Cells(aojv(r), f.pos(GetText(3369266), True, True)).Text = mJunNo
+                For r = 0 To F논리행수() - 1
+                    fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369266), True, True)).Text = mJunNo
                 Next
             End If
         End If
-        ' aoee gets one entry per visible row index r, with a spare slot from the ReDim upper
+        ' m전표키 gets one entry per visible row index r, with a spare slot from the ReDim upper
         ' bound. It is filled only when svFS_BALJU >= 1, and COrder receives it.
-        ReDim aoee(aoju())
+        ReDim m전표키(F논리행수())
         ' Stays True only if no row passes the required-field test below; COrder receives the
         ' final value.
         Dim GTIT삭제대상 As Boolean = True
@@ -234,14 +234,14 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Dim i매출구분%, 순번%
         Dim TR As OleDbTransaction = ACN.BeginTransaction()
         aodu.Transaction = TR
-        For r = 0 To aoju() - 1
-            iFee = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369276), True, True)).Value)
-            iP_CHA = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369288), True, True)).Value)
-            jI_CHA = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369300), True, True)).Value)
-            iW_CHA = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369310), True, True)).Value)
-            dSU = CDec(fpS.Cells(aojv(r), f.pos(GetText(3369322), True, True)).Value)
-            dVAT_E = CDec(fpS.Cells(aojv(r), f.pos(GetText(3369330), True, True)).Value)
-            d할인액 = CDec(fpS.Cells(aojv(r), f.pos(GetText(3369340), True, True)).Value)
+        For r = 0 To F논리행수() - 1
+            iFee = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369276), True, True)).Value)
+            iP_CHA = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369288), True, True)).Value)
+            jI_CHA = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369300), True, True)).Value)
+            iW_CHA = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369310), True, True)).Value)
+            dSU = CDec(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369322), True, True)).Value)
+            dVAT_E = CDec(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369330), True, True)).Value)
+            d할인액 = CDec(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369340), True, True)).Value)
 
             SAVED = True '에러 값
             ' A row is saved only if its fee code has the fields it needs. For example, fee 20
@@ -269,7 +269,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
 
             '------------------------------------------------------------------
 
-            SAVED = SAVED And fpS.Cells(aojv(r), f.pos(GetText(3369350), True, True)).Text.Trim() <> "" '시스템관리_일자관리
+            SAVED = SAVED And fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369350), True, True)).Text.Trim() <> "" '시스템관리_일자관리
 
             '------------------------------------------------------------------
             If SAVED Then
@@ -296,26 +296,26 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 aodu.Parameters.Add(GetText(3369594), OleDbType.VarWChar, 255) 'fCUST_ADD AS 주문ADD,
                 aodu.Parameters.Add(GetText(3369610), OleDbType.Integer) 'Fdata_nno AS 분식번호
 
-                iRec = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369626), True, True)).Value)
+                iRec = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369626), True, True)).Value)
                 ' The slip number comes from the cell text through drVAL rather than from the cell
                 ' value.
-                iJun = CInt(drVAL(fpS.Cells(aojv(r), f.pos(GetText(3369644), True, True)).Text, True))
-                iOrd = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369654), True, True)).Value)
-                dSU = CDec(fpS.Cells(aojv(r), f.pos(GetText(3369670), True, True)).Value)
-                d주문순번 = CDec(drVAL(fpS.Cells(aojv(r), f.pos(GetText(3369678), True, True)).Text, True))
-                dEARR = CDec(fpS.Cells(aojv(r), f.pos(GetText(3369688), True, True)).Value)
-                msgBuf = fpS.Cells(aojv(r), f.pos(GetText(3369702), True, True)).Text
-                REMARK = fpS.Cells(aojv(r), f.pos(GetText(3369714), True, True)).Text
-                str매입처 = fpS.Cells(aojv(r), f.pos(GetText(3369728), True, True)).Text.Trim()
-                i매출구분 = CInt(fpS.Cells(aojv(r), f.pos(GetText(3369746), True, True)).Value)
-                순번 = CInt(drVAL(CStr(fpS.Cells(aojv(r), f.pos(GetText(3369754), True, True)).Value), True))
+                iJun = CInt(drVAL(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369644), True, True)).Text, True))
+                iOrd = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369654), True, True)).Value)
+                dSU = CDec(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369670), True, True)).Value)
+                d주문순번 = CDec(drVAL(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369678), True, True)).Text, True))
+                dEARR = CDec(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369688), True, True)).Value)
+                msgBuf = fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369702), True, True)).Text
+                REMARK = fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369714), True, True)).Text
+                str매입처 = fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369728), True, True)).Text.Trim()
+                i매출구분 = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369746), True, True)).Value)
+                순번 = CInt(drVAL(CStr(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369754), True, True)).Value), True))
                 ' In work mode 38, outside full entry, the remark is replaced by three cells
-                ' joined with fixed separator texts. These cells are read through aojw rather than
-                ' aojv.
+                ' joined with fixed separator texts. These cells are read through F논리행둘째줄 rather than
+                ' F논리행첫줄.
                 If config.cfgFWORK = 38 And Not is전체입력 Then
-                    msgBuf = fpS.Cells(aojw(r), f.pos(GetText(3369764), True, True)).Text & GetText(3369772) _
-                        & fpS.Cells(aojw(r), f.pos(GetText(3369778), True, True)).Text & GetText(3369788) _
-                        & fpS.Cells(aojw(r), f.pos(GetText(3369794), True, True)).Text
+                    msgBuf = fpS.Cells(F논리행둘째줄(r), f.pos(GetText(3369764), True, True)).Text & GetText(3369772) _
+                        & fpS.Cells(F논리행둘째줄(r), f.pos(GetText(3369778), True, True)).Text & GetText(3369788) _
+                        & fpS.Cells(F논리행둘째줄(r), f.pos(GetText(3369794), True, True)).Text
                 End If
                 aodu.Parameters(GetText(3369802)).Value = iJun   'FJUNNO  AS 전표순번
                 aodu.Parameters(GetText(3369814)).Value = iOrd   'FORDERCHA  AS 거래처순번
@@ -396,7 +396,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                     RC1.TimeStamp = TimeStamp()
                     REMARK = RC1.Encoding()
                     aodu.Parameters(GetText(3370760)).Value = REMARK
-                    fpS.Cells(aojv(r), f.pos(GetText(3370776), True, True)).Text = REMARK
+                    fpS.Cells(F논리행첫줄(r), f.pos(GetText(3370776), True, True)).Text = REMARK
                     Be = GetText(3370790) & TABLE_CODE _
                                 & GetText(3370818)
                 End If
@@ -411,9 +411,9 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                         If drLEFT(Be, 6) = GetText(3371120) Then
                             aodu.CommandText = GetText(3371136)
 
-                            aoee(r) = CInt(aodu.ExecuteScalar)
+                            m전표키(r) = CInt(aodu.ExecuteScalar)
                         Else
-                            aoee(r) = iRec
+                            m전표키(r) = iRec
                         End If
                     End If
                 Catch EX As Exception
@@ -455,16 +455,16 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         TR.Commit()
         aodu.Transaction = Nothing
 
-        ' COrder receives the open connection, the grid, aoee and the current aDelete list. Its
+        ' COrder receives the open connection, the grid, m전표키 and the current aDelete list. Its
         ' history record is written before Excute, and both finish before the connection is
         ' closed.
-        Dim AO As New COrder(mDate, mJunNo, mCust, mJi, mSa, InWorkKind, InWork, ACN, f, fpS, al원본전표, aoee, aDelete)
+        Dim AO As New COrder(mDate, mJunNo, mCust, mJi, mSa, InWorkKind, InWork, ACN, f, fpS, al원본전표, m전표키, aDelete)
         AO.is전체입력 = is전체입력
         AO.tb주문번호 = tb주문번호
         AO.tb비고1 = tb비고1
         AO.tb비고2 = tb비고2
         AO.tb송장 = tb송장
-        AO.is납품예정일체크 = aodr
+        AO.is납품예정일체크 = m납품예정일체크
         AO.dt납품예정일 = dt납품예정일.Value
         AO.lb출고액값 = lb출고액값
         AO.old납품예정일 = aoer

@@ -22,30 +22,30 @@ Partial Public Class TIOSHEET
     Private aoep As Boolean
     ''' <summary>
     ''' First scanner port, opened in TIOSHEET_Load from SetInfo.Scanner1Port and closed in
-    ''' TIOSHEET_FormClosed under the same DalteVel.txt condition; aoey is the second scanner's port.
+    ''' TIOSHEET_FormClosed under the same DalteVel.txt condition; m스캐너포트2 is the second scanner's port.
     ''' </summary>
-    Private aoex As SerialPort
-    Private aoey As SerialPort
+    Private m스캐너포트1 As SerialPort
+    Private m스캐너포트2 As SerialPort
     ''' <summary>
     ''' Receives the last scanned barcode text, which CheckFocus then copies into the grid; it is
     ''' created only when DalteVel.txt exists at load.
     ''' </summary>
-    Private aoez As TextBox
+    Private m스캔바코드 As TextBox
     Private aofa As Boolean
     ''' <summary>
     ''' Holds the ten recent-search menu items, filled in load order 1 to 10.
     ''' </summary>
-    Private aofb As New ArrayList
+    Private al최근검색메뉴 As New ArrayList
     ''' <summary>
-    ''' Menu items whose Checked state is compared at closing; its index order must match aofh,
+    ''' Menu items whose Checked state is compared at closing; its index order must match al체크메뉴값,
     ''' which is built from it.
     ''' </summary>
-    Private aofg As New ArrayList
+    Private al체크메뉴 As New ArrayList
     ''' <summary>
-    ''' Snapshot of each aofg item's Checked value as the string "True" or "False", taken after
+    ''' Snapshot of each al체크메뉴 item's Checked value as the string "True" or "False", taken after
     ''' FormLoad so that settings FormLoad applies are not logged as changes.
     ''' </summary>
-    Private aofh As ArrayList
+    Private al체크메뉴값 As ArrayList
 
     Private Sub Init(ByVal mySerial As SerialPort, ByVal PortName As String, _
            ByVal IsCutTok As Boolean)
@@ -141,15 +141,15 @@ Partial Public Class TIOSHEET
         ' TextBox 컨트롤은 Windows Form(UI) 스레드에서 사용되기 때문에
         ' Main(Handler) 스레드에서 직접 접근할 수 없다.
 
-        If aoez.InvokeRequired() = True Then
+        If m스캔바코드.InvokeRequired() = True Then
             ' invoke를 사용하여, Windows Form 스레드에서 내가 선언한 
             ' 주소값을 호출한다.
             ' 그 후 내가 선언한 주소값에서 txtBar.Text = message; 가
             ' 실행되도록 한다.
         Else
             ' invoke 사용이 필요없다면 바로 적용한다.
-            aoez.Text = message
-            ' CheckFocus runs only on this direct path, so the grid is updated only when aoez
+            m스캔바코드.Text = message
+            ' CheckFocus runs only on this direct path, so the grid is updated only when m스캔바코드
             ' needs no Invoke.
             CheckFocus()
         End If
@@ -184,14 +184,14 @@ Partial Public Class TIOSHEET
             ' Edit mode is turned off before setting the cell text and turned back on at the end,
             ' leaving the cursor in the same editable cell.
             fp.EditMode = False
-            fpS.Cells(nRow, f.pos("영업란고정", True, True)).Text = aoez.Text
+            fpS.Cells(nRow, f.pos("영업란고정", True, True)).Text = m스캔바코드.Text
             ' Marks the row as filled by a scan and clears aodh before the follow-up handler runs.
             aofa = True
             aodh = False
-            ' aojd is called with placeholder sender and arguments; setting aods beforehand
+            ' bt품목_Click is called with placeholder sender and arguments; setting aods beforehand
             ' suppresses this one call, and the next line clears it so the suppression lasts for a
             ' single scan.
-            If aods = False Then aojd(New Object, New EventArgs)
+            If aods = False Then bt품목_Click(New Object, New EventArgs)
             aods = False
             fp.EditMode = True
         End If
@@ -233,8 +233,8 @@ Partial Public Class TIOSHEET
         If xDR_POS작동중 = False Then
             If File.Exists(Application.StartupPath & "\DalteVel.txt") Then
                 '바코드 사용시
-                CloseScanner(aoex, SetInfo.Scanner1Port)
-                CloseScanner(aoey, SetInfo.Scanner2Port)
+                CloseScanner(m스캐너포트1, SetInfo.Scanner1Port)
+                CloseScanner(m스캐너포트2, SetInfo.Scanner2Port)
                 'ComPort: Com1 문자열로 입력
             End If
         End If
@@ -264,11 +264,11 @@ Partial Public Class TIOSHEET
             e.Cancel = True
         End If
         myStr = ""
-        For i = 0 To aofg.Count - 1
+        For i = 0 To al체크메뉴.Count - 1
             ' A change is recorded as text, old value and new value, for example
             ' "수량입력▶False▶True●"; unchanged items add nothing.
-            If aofh(i) <> CType(aofg(i), System.Windows.Forms.MenuItem).Checked.ToString Then
-                myStr &= CType(aofg(i), System.Windows.Forms.MenuItem).Text & "▶" & aofh(i) & "▶" & CType(aofg(i), System.Windows.Forms.MenuItem).Checked.ToString & "●"
+            If al체크메뉴값(i) <> CType(al체크메뉴(i), System.Windows.Forms.MenuItem).Checked.ToString Then
+                myStr &= CType(al체크메뉴(i), System.Windows.Forms.MenuItem).Text & "▶" & al체크메뉴값(i) & "▶" & CType(al체크메뉴(i), System.Windows.Forms.MenuItem).Checked.ToString & "●"
             End If
         Next
         ' No changed menu items means no database connection is opened and nothing is logged.
@@ -286,55 +286,55 @@ Partial Public Class TIOSHEET
         ' 시간단축을 위해서
         If xDR_POS작동중 = False Then
             ' Scanners are set up only when DalteVel.txt sits next to the executable and xDR_POS작동중
-            ' is False; otherwise aoez stays unset and no ports are opened.
+            ' is False; otherwise m스캔바코드 stays unset and no ports are opened.
             If File.Exists(Application.StartupPath & "\DalteVel.txt") Then
                 '바코드 사용시
                 SetInfo = New clsSetInfo
-                Init(aoex, SetInfo.Scanner1Port, SetInfo.Scanner1Cut)
-                Init(aoey, SetInfo.Scanner2Port, SetInfo.Scanner2Cut)
-                aoez = New TextBox()
+                Init(m스캐너포트1, SetInfo.Scanner1Port, SetInfo.Scanner1Cut)
+                Init(m스캐너포트2, SetInfo.Scanner2Port, SetInfo.Scanner2Cut)
+                m스캔바코드 = New TextBox()
             End If
         End If
 
-        aofb.Add(ctm최근검색1)
-        aofb.Add(ctm최근검색2)
-        aofb.Add(ctm최근검색3)
-        aofb.Add(ctm최근검색4)
-        aofb.Add(ctm최근검색5)
-        aofb.Add(ctm최근검색6)
-        aofb.Add(ctm최근검색7)
-        aofb.Add(ctm최근검색8)
-        aofb.Add(ctm최근검색9)
-        aofb.Add(ctm최근검색10)
+        al최근검색메뉴.Add(ctm최근검색1)
+        al최근검색메뉴.Add(ctm최근검색2)
+        al최근검색메뉴.Add(ctm최근검색3)
+        al최근검색메뉴.Add(ctm최근검색4)
+        al최근검색메뉴.Add(ctm최근검색5)
+        al최근검색메뉴.Add(ctm최근검색6)
+        al최근검색메뉴.Add(ctm최근검색7)
+        al최근검색메뉴.Add(ctm최근검색8)
+        al최근검색메뉴.Add(ctm최근검색9)
+        al최근검색메뉴.Add(ctm최근검색10)
 
-        ' The order added here fixes the index pairing with aofh used in TIOSHEET_FormClosing.
-        aofg.Add(ctm영업란대표입력)
-        aofg.Add(ctm영업란라인별입력)
-        aofg.Add(ctm영업란고정)
-        aofg.Add(ctm지점고정)
-        aofg.Add(ctm비고환경0)
-        aofg.Add(ctm비고환경1)
-        aofg.Add(ctm비고환경2)
-        aofg.Add(ctm금액환경1)
-        aofg.Add(ctm금액환경2)
-        aofg.Add(ctm금액환경3)
-        aofg.Add(ctm금액환경4)
-        aofg.Add(ctm금액환경5)
-        aofg.Add(ctm금액환경6)
-        aofg.Add(ctm금액환경7)
-        aofg.Add(ctm수량입력)
-        aofg.Add(ctm단가입력)
-        aofg.Add(ctm부가세입력)
-        aofg.Add(ctm규격검색)
-        aofg.Add(ctm수량2입력)
+        ' The order added here fixes the index pairing with al체크메뉴값 used in TIOSHEET_FormClosing.
+        al체크메뉴.Add(ctm영업란대표입력)
+        al체크메뉴.Add(ctm영업란라인별입력)
+        al체크메뉴.Add(ctm영업란고정)
+        al체크메뉴.Add(ctm지점고정)
+        al체크메뉴.Add(ctm비고환경0)
+        al체크메뉴.Add(ctm비고환경1)
+        al체크메뉴.Add(ctm비고환경2)
+        al체크메뉴.Add(ctm금액환경1)
+        al체크메뉴.Add(ctm금액환경2)
+        al체크메뉴.Add(ctm금액환경3)
+        al체크메뉴.Add(ctm금액환경4)
+        al체크메뉴.Add(ctm금액환경5)
+        al체크메뉴.Add(ctm금액환경6)
+        al체크메뉴.Add(ctm금액환경7)
+        al체크메뉴.Add(ctm수량입력)
+        al체크메뉴.Add(ctm단가입력)
+        al체크메뉴.Add(ctm부가세입력)
+        al체크메뉴.Add(ctm규격검색)
+        al체크메뉴.Add(ctm수량2입력)
         FormLoad()
 
         Dim i As Integer
         ' Built after FormLoad so the snapshot records the menu state the user starts with on this
         ' screen.
-        aofh = New ArrayList
-        For i = 0 To aofg.Count - 1
-            aofh.Add(CType(aofg(i), System.Windows.Forms.MenuItem).Checked.ToString)
+        al체크메뉴값 = New ArrayList
+        For i = 0 To al체크메뉴.Count - 1
+            al체크메뉴값.Add(CType(al체크메뉴(i), System.Windows.Forms.MenuItem).Checked.ToString)
         Next
     End Sub
 

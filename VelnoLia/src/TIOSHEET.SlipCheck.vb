@@ -24,14 +24,14 @@ Partial Public Class TIOSHEET
     ''' cancels, saving fails, the date is refused, the slip is absent and new slips are not
     ''' allowed, or the permission or combo lookup fails. Returns True once the screen is set up.
     ''' </summary>
-    Private Function aohx(ByVal is원본 As Boolean, Optional ByVal is신규허용 As Boolean = False) As Boolean
+    Private Function F전표열기(ByVal is원본 As Boolean, Optional ByVal is신규허용 As Boolean = False) As Boolean
 
         Dim mConn As OleDbConnection                              'DB커넥션 인스턴스
 
         ' Checks the date in mDate again. A failure only warns and drops the date-update path; the
         ' open still continues.
         If mUpdate Then
-            If aoia(CTOD(mDate)) = False Then SIGN("-IMP-날짜 입력 오류입니다. 전표를 다시 확인하세요.", 2, ICONINFORMATION, True, False, True) : mUpdate = False
+            If F날짜규칙점검(CTOD(mDate)) = False Then SIGN("-IMP-날짜 입력 오류입니다. 전표를 다시 확인하세요.", 2, ICONINFORMATION, True, False, True) : mUpdate = False
         End If
 
         ' The prompt appears only when TIO_UPDATE is 1. Yes keeps mUpdate, No clears it so only
@@ -62,15 +62,15 @@ Partial Public Class TIOSHEET
         ' picker to the config.x가상시계 date.
         If F달력날짜점검(mConn, True) = False Then mConn.Close() : Return False
 
-        aonw()
+        F대기커서켜기()
 
-        Dim bExistFile As Boolean = aohw(mConn)
+        Dim bExistFile As Boolean = F전표존재(mConn)
 
-        ' With is신규허용 False, a slip that aohw reports as absent ends the open here. With it True,
+        ' With is신규허용 False, a slip that F전표존재 reports as absent ends the open here. With it True,
         ' the flow falls through to the 압축해제스킵 path.
         If is신규허용 = False AndAlso bExistFile = False Then
-            ' From aonw onward, every early return calls aonx first, as here.
-            mConn.Close() : aonx()
+            ' From F대기커서켜기 onward, every early return calls F대기커서끄기 first, as here.
+            mConn.Close() : F대기커서끄기()
             Return False
         End If
         aogg()
@@ -88,21 +88,21 @@ Partial Public Class TIOSHEET
             Case Is <= 20
                 If ChkPass("TIOSHEET_원본", InArrayIndex + 1, "") = False Then
                     '원본출력권한 없음, 권한비교표에서 확인요망.
-                    mConn.Close() : aonx()
+                    mConn.Close() : F대기커서끄기()
                     SIGN("-IMP-작업조건 ""원본인쇄"" 권한설정을 확인하세요.() TIOSHEET_원본", 2, ICONINFORMATION, True, False, True)
                     Return False
                 End If
             Case 21
                 If ChkPass("TIOSHEET_센타출고", 16, "") = False Then
                     '출고전표확인권한 없음, 요망.
-                    mConn.Close() : aonx()
+                    mConn.Close() : F대기커서끄기()
                     SIGN("-IMP-작업조건 ""출고전표확인"" 권한설정을 확인하세요.() TIOSHEET_센타출고", 2, ICONINFORMATION, True, False, True)
                     Return False
                 End If
             Case 22, 23
                 '출고전표확인권한 없음, 요망.
                 If ChkPass("TIOSHEET_최종출고", 3, "") = False Then
-                    mConn.Close() : aonx()
+                    mConn.Close() : F대기커서끄기()
                     SIGN("-IMP-작업조건 ""출고전표확인"" 권한설정을 확인하세요.() TIOSHEET_최종출고", 2, ICONINFORMATION, True, False, True)
                     Return False
                 End If
@@ -110,7 +110,7 @@ Partial Public Class TIOSHEET
 
         If InArrayIndex = -1 Then
             '일치 작업종류 없음 
-            mConn.Close() : aonx()
+            mConn.Close() : F대기커서끄기()
             SIGN("-IMP-에러:작업종류목록에없음. " + CStr(InWorkKind), 2, ICONINFORMATION, True, False, True)
             Return False
         End If
@@ -120,7 +120,7 @@ Partial Public Class TIOSHEET
         Dim sInComKind As String = aComKind원본(InArrayIndex)
         Dim isx As Integer = StrASCAN(aComKind제품별콤보, sInComKind)
         If isx = -1 Then
-            mConn.Close() : aonx()
+            mConn.Close() : F대기커서끄기()
             SIGN("-IMP-에러:내부콤보목록에없음. " + sInComKind, 2, ICONINFORMATION, True, False, True)
             Return False
         End If
@@ -276,7 +276,7 @@ Partial Public Class TIOSHEET
     ''' only when its ChkPass call returns False. The first rule that fails shows its message and
     ''' returns False.
     ''' </summary>
-    Private Function aoia(ByVal dDate As Date) As Boolean
+    Private Function F날짜규칙점검(ByVal dDate As Date) As Boolean
         Dim mConn As OleDbConnection, mAdapt As OleDbDataAdapter, mTable As DataTable, sql As String
         ' The connection is never opened here; the data adapter's Fill opens and closes a closed
         ' connection by itself.
@@ -401,7 +401,7 @@ mEXIT:
         Return return_value
     End Function
     ''' <summary>
-    ''' Applies the same rules as aoia, but to the dt날짜 picker value and on the caller's open
+    ''' Applies the same rules as F날짜규칙점검, but to the dt날짜 picker value and on the caller's open
     ''' connection. With is날짜복원 True, a failure also resets the picker and mDate.
     ''' </summary>
     Private Function F달력날짜점검(ByVal conn As OleDbConnection, Optional ByVal is날짜복원 As Boolean = True) As Boolean

@@ -96,7 +96,7 @@ Partial Public Class TIOSHEET
     ''' The connection is opened only for the F전표보호 check. It is closed on both outcomes before
     ''' tUIBinding, and the grid is updated only when the check passes.
     ''' </summary>
-    Private Sub aohv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt불러오기.Click
+    Private Sub bt불러오기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt불러오기.Click
         F셀내용복구()
         Me.Cursor = Cursors.WaitCursor
         Dim conn As New OleDb.OleDbConnection(config.ConnStr)
@@ -108,8 +108,8 @@ Partial Public Class TIOSHEET
             Exit Sub
         End If
         conn.Close()
-        Dim t As Boolean = aohx(True, True)
-        aohz()
+        Dim t As Boolean = F전표열기(True, True)
+        F합계줄표시()
         Me.Cursor = Cursors.Arrow
     End Sub
 #Region "전표읽기"
@@ -396,12 +396,12 @@ Partial Public Class TIOSHEET
                 fpS.Cells(0, 0, n자료수 - 1, fpS.ColumnCount - 1).Locked = True
             End If
         End If
-        aohy(conn)
+        F전표합계표시(conn)
         bt상호.Enabled = False
     End Sub
     ''' <summary>
     ''' Batch price update for several slips on one date: after a single FormLoad, each slip number
-    ''' is put into UpDownNO and loaded through aohx. Its prices are then recalculated by
+    ''' is put into UpDownNO and loaded through F전표열기. Its prices are then recalculated by
     ''' OilUtil.F단가재처리 and the slip is saved.
     ''' </summary>
     Public Sub ctm단가재계산저장(ByVal c선택날짜 As String, ByVal al선택 As ArrayList)
@@ -411,7 +411,7 @@ Partial Public Class TIOSHEET
             mDate = util.DTOC(dt날짜.Value, False, 0)
             mJunNo = al선택.Item(i)
             UpDownNO.Value = mJunNo
-            aohx(True, False)
+            F전표열기(True, False)
 
             OilUtil.F단가재처리(False, True, False, False, False) '금액재계산
             SaveData(False, False)

@@ -45,7 +45,7 @@ Partial Public Class TIOSHEET
            ' With no item code the routine only moves the cursor; no amounts are touched and the
            ' row is not flagged.
            If ITEM = 0 Then
-               aokl(ID, f.pos("SANG", True, True)) : Exit Sub  '000 입력시
+               F셀편집이동(ID, f.pos("SANG", True, True)) : Exit Sub  '000 입력시
            End If
 
            '로드--------------------------------------------------------------------------------------------------------------------------------------
@@ -234,7 +234,7 @@ Partial Public Class TIOSHEET
            전표처리수량()
            If F필드칼럼커서(ID, f.pos("SANG", True, True)) = False Then
                '품목란금액란 처리
-               aokl(ID, f.pos("DANGA", True, True))
+               F셀편집이동(ID, f.pos("DANGA", True, True))
            Else
                전표처리이동()
            End If

@@ -179,7 +179,7 @@ Partial Public Class TIOSHEET
         Next
         ' Totals are recomputed once, after every row is in place, rather than row by row.
         SCR_SUM전체재계산()
-        Row증가(Me.aodn, True)
+        Row증가(Me.m라인증가수, True)
         ' Column visibility is set only after loading, from the current warehouse and lot
         ' settings.
         Me.fpS.Columns(Me.f.pos("LOT번호", True, True)).Visible = is입출고창고용거래()

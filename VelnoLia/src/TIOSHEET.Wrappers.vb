@@ -5,30 +5,30 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Slip-record keys per visible row, filled by SaveData and handed to COrder.
     ''' </summary>
-    Private aoee() As Integer
+    Private m전표키() As Integer
     ''' <summary>
-    ''' Arguments of a repeated item search (slot 0: the row of the search history), set by aond.
+    ''' Arguments of a repeated item search (slot 0: the row of the search history), set by F최근검색재실행.
     ''' </summary>
-    Private aofc() As String
+    Private a최근검색인자() As String
 
     ''' <summary>
-    ''' Rows added at once when the last item row reaches the grid's end: the form's row step aodn.
+    ''' Rows added at once when the last item row reaches the grid's end: the form's row step m라인증가수.
     ''' </summary>
     Private ReadOnly Property 라인증가수() As Integer
         Get
-            Return aodn
+            Return m라인증가수
         End Get
     End Property
 
 #Region "전표읽기"
     ''' <summary>
-    ''' Reads the slip of mDate/mJunNo again and sets up the screen (see aohx).
+    ''' Reads the slip of mDate/mJunNo again and sets up the screen (see F전표열기).
     ''' </summary>
     Private Function F전표읽기(ByVal is원본 As Boolean) As Boolean
-        Return aohx(is원본)
+        Return F전표열기(is원본)
     End Function
     Private Sub F전표읽기(ByVal sender As Object, ByVal e As EventArgs)
-        aohx(True)
+        F전표열기(True)
     End Sub
 
     ''' <summary>
@@ -46,10 +46,10 @@ Partial Public Class TIOSHEET
     End Function
 
     ''' <summary>
-    ''' Moves the screen to date dDate after the date rules of aoia; False when the date is refused.
+    ''' Moves the screen to date dDate after the date rules of F날짜규칙점검; False when the date is refused.
     ''' </summary>
     Private Function F날짜변경(ByVal dDate As Date) As Boolean
-        If aoia(dDate) = False Then Return False
+        If F날짜규칙점검(dDate) = False Then Return False
         dt날짜.Value = dDate
         mDate = util.DTOC(dDate, False, 0)
         Return True
@@ -63,17 +63,17 @@ Partial Public Class TIOSHEET
     End Function
 
     ''' <summary>
-    ''' True while the date is open for changes (the date rules of aoia).
+    ''' True while the date is open for changes (the date rules of F날짜규칙점검).
     ''' </summary>
     Private Function F마감(ByVal dDate As Date) As Boolean
-        Return aoia(dDate)
+        Return F날짜규칙점검(dDate)
     End Function
 
     ''' <summary>
     ''' The slip asked for is not there: a new slip is started.
     ''' </summary>
     Private Sub F전표없음(ByVal sender As Object, ByVal e As EventArgs)
-        aoif(True)
+        F신규전표준비(True)
     End Sub
 
     ''' <summary>
@@ -108,7 +108,7 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' After a slip is read: totals of the loaded rows are shown.
     ''' </summary>
-    Private Sub aohy(ByVal conn As OleDbConnection)
+    Private Sub F전표합계표시(ByVal conn As OleDbConnection)
         SCR_SUM전체재계산()
         SumDisp(False)
     End Sub
@@ -116,7 +116,7 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' After a slip is opened or reset: the totals line is redrawn.
     ''' </summary>
-    Private Sub aohz()
+    Private Sub F합계줄표시()
         SumDisp(False)
     End Sub
 
@@ -130,7 +130,7 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Whether the slip mDate/mJunNo (of mCust for kinds other than 7 and 8) stands in the year's 원장_ table.
     ''' </summary>
-    Private Function aohw(ByVal conn As OleDbConnection) As Boolean
+    Private Function F전표존재(ByVal conn As OleDbConnection) As Boolean
         Dim mCmd As OleDbCommand = conn.CreateCommand
         If InWorkKind = 7 Or InWorkKind = 8 Then
             mCmd.CommandText = "select count(*) from 원장_" + YEAR4(mDate) + " Where 매출입구분=? and 전표번호=?"
@@ -148,10 +148,10 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Start and end of F전표열기's work: the wait cursor.
     ''' </summary>
-    Private Sub aonw()
+    Private Sub F대기커서켜기()
         Me.Cursor = Cursors.WaitCursor
     End Sub
-    Private Sub aonx()
+    Private Sub F대기커서끄기()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -215,7 +215,7 @@ Partial Public Class TIOSHEET
         Dim nRow As Integer = fpS.ActiveRowIndex
         For c As Integer = fpS.ActiveColumnIndex + 1 To fpS.ColumnCount - 1
             If F필드칼럼커서(nRow, c) Then
-                aokl(nRow, c)
+                F셀편집이동(nRow, c)
                 Exit Sub
             End If
         Next
@@ -240,13 +240,13 @@ Partial Public Class TIOSHEET
     ''' The cursor goes to the row's 품목사양, 카드값제외 or 사입점 cell; after the last of them, to the next row.
     ''' </summary>
     Private Sub aohg(ByVal is현위치맨앞 As Boolean)
-        aokl(fpS.ActiveRowIndex, f.pos("품목사양", True, True))
+        F셀편집이동(fpS.ActiveRowIndex, f.pos("품목사양", True, True))
     End Sub
     Private Sub aohm()
-        aokl(fpS.ActiveRowIndex, f.pos("카드값제외", True, True))
+        F셀편집이동(fpS.ActiveRowIndex, f.pos("카드값제외", True, True))
     End Sub
     Private Sub aohn()
-        aokl(fpS.ActiveRowIndex, f.pos("사입점", True, True))
+        F셀편집이동(fpS.ActiveRowIndex, f.pos("사입점", True, True))
     End Sub
     Private Sub aohj()
         GoNextRow(False, False)
@@ -322,7 +322,7 @@ Partial Public Class TIOSHEET
     ''' Update mode: the active cell is taken up again for editing.
     ''' </summary>
     Private Sub aokj(ByVal nRow As Integer, ByVal nCol As Integer)
-        aokl(nRow, nCol)
+        F셀편집이동(nRow, nCol)
     End Sub
 #End Region
 
@@ -337,7 +337,7 @@ Partial Public Class TIOSHEET
         bt사원_Click(sender, e)
     End Sub
     Private Sub tb지판_Validated(ByVal sender As Object, ByVal e As EventArgs)
-        aoik(sender, e)
+        bt지판_Click(sender, e)
     End Sub
 #End Region
 
@@ -399,7 +399,7 @@ Partial Public Class TIOSHEET
     ''' After OilUtil made the purchase slip: the slip is read again.
     ''' </summary>
     Private Sub F매입전표자동생성(ByVal is원본 As Boolean)
-        aohx(is원본)
+        F전표열기(is원본)
     End Sub
 #End Region
 

@@ -15,7 +15,7 @@ Partial Public Class TIOSHEET
     ''' changes. It first sets defaults for both modes: many items are disabled or hidden, and
     ''' others follow isEdit combined with config.ChkPass rights. In edit mode it then loads
     ''' balances, lays out the memo and order fields, and colours the tax invoice and statement
-    ''' buttons. ParamConn is passed on to every database call. When is전화표시완료 is True, the aoic call
+    ''' buttons. ParamConn is passed on to every database call. When is전화표시완료 is True, the F거래처라벨표시 call
     ''' is skipped in both modes.
     ''' </summary>
     Public Sub EditMode(ByVal ParamConn As OleDbConnection, ByVal isEdit As Boolean, Optional ByVal is전화표시완료 As Boolean = False)
@@ -124,12 +124,12 @@ Partial Public Class TIOSHEET
             ctm금액환경.Enabled = isEdit
             ctm비고환경.Enabled = isEdit
             ctm규격검색.Enabled = isEdit
-            ' Quantity entry also needs aofj to be True, and price entry (below) needs aofk. Both
+            ' Quantity entry also needs is수량입력허용 to be True, and price entry (below) needs is단가입력허용. Both
             ' are fields of the class.
-            ctm수량입력.Enabled = isEdit And aofj
+            ctm수량입력.Enabled = isEdit And is수량입력허용
             ctm단위란환경.Enabled = isEdit
             ctm단위란양식변경.Enabled = isEdit
-            ctm단가입력.Enabled = isEdit And aofk
+            ctm단가입력.Enabled = isEdit And is단가입력허용
             ctm부가세입력.Enabled = isEdit
             ' Unchecked and disabled on every call. Only edit mode with config.cfgFWORK = 38
             ' checks it again, and even then it stays disabled.
@@ -158,7 +158,7 @@ Partial Public Class TIOSHEET
                     guraeVAT = CInt(DBUtil.GuraeRead(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3375142), mCust, False, False))
                 End If
 
-                aodo = False
+                is빈전표초기화중 = False
 
                 Dim custKey As Integer, printCust As Integer
                 Dim dtTax As DataTable
@@ -183,7 +183,7 @@ Partial Public Class TIOSHEET
                 ' The same skip on is전화표시완료 appears in the view branch. In both modes the full
                 ' recalculation runs before SumDisp.
                 If Not is전화표시완료 Then
-                    aoic(ParamConn)
+                    F거래처라벨표시(ParamConn)
                 End If
 
                 SCR_SUM전체재계산()
@@ -455,7 +455,7 @@ Partial Public Class TIOSHEET
                 ' View mode repeats the load and recalculation steps. It skips all layout and
                 ' rights work and ends with aojg, which only this branch calls.
                 If Not is전화표시완료 Then
-                    aoic(ParamConn)
+                    F거래처라벨표시(ParamConn)
                 End If
 
                 SCR_SUM전체재계산()

@@ -12,7 +12,7 @@ Partial Public Class TIOSHEET
 
         Dim str가져온최근전표번호() As String = drSPLIT(cfgRead(configFile, "", ""), "◆ᵢ◆", 10, 1000)
         For i As Integer = 0 To 9
-            aofb(i).Text = str가져온최근전표번호(i)
+            al최근검색메뉴(i).Text = str가져온최근전표번호(i)
         Next
 
     End Sub
@@ -30,7 +30,7 @@ Partial Public Class TIOSHEET
 
             For i As Integer = 9 To 1 Step -1
 
-                aofb(i).Text = aofb(i - 1).Text
+                al최근검색메뉴(i).Text = al최근검색메뉴(i - 1).Text
 
             Next
 
@@ -39,7 +39,7 @@ Partial Public Class TIOSHEET
             Dim allstr As String = ""
             For i As Integer = 0 To 9
 
-                allstr = allstr & aofb(i).Text & "¿"
+                allstr = allstr & al최근검색메뉴(i).Text & "¿"
 
             Next
 
@@ -66,7 +66,7 @@ Partial Public Class TIOSHEET
 
         If nowRow > -1 Then
 
-            Call aokl(nowRow, 0)
+            Call F셀편집이동(nowRow, 0)
             Me.fp.EditMode = False
             Me.bt전표내품명검색반복.Focus()
 
