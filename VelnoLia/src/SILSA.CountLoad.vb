@@ -5,7 +5,7 @@ Partial Public Class SILSA
     ''' Runs the whole load: it asks for a date range, reads grouped count rows, keeps those for the
     ''' head office (DBL_CHASU 999) or for the branch code in lb거래처코드, and asks for confirmation. It
     ''' then makes two passes over the kept rows, writes a work log, closes the connection, reports
-    ''' the count and calls altw. Cancelling, a failed read, an empty result or a refusal all return
+    ''' the count and calls F실사목록읽기. Cancelling, a failed read, an empty result or a refusal all return
     ''' before the connection is opened.
     ''' </summary>
     Private Sub 실사자료불러오기()
@@ -161,7 +161,7 @@ Partial Public Class SILSA
         End Try
         MsgBox("실사자료 " & dtA.DefaultView.Count & "건 불러오기 작업완료되었습니다.")
 
-        altw()
+        F실사목록읽기()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -193,11 +193,11 @@ Partial Public Class SILSA
         If cb장비선택.SelectedIndex = 0 Then
             실사자료불러오기()
         ElseIf cb장비선택.SelectedIndex = 1 Then
-            aluu()
+            cmPDA표시()
         ElseIf cb장비선택.SelectedIndex = 2 Then
-            aluv()
+            cm핸디터미널표시()
         ElseIf cb장비선택.SelectedIndex = 3 Then
-            alvb()
+            F엑셀실사불러오기()
         End If
     End Sub
 

@@ -145,12 +145,12 @@ Partial Public Class SILSA
         Me.lb거래처코드.Enabled = Me.rd지점.Checked
 
         If Me.rd본사.Checked = True Then
-            ' alsz selects the save path in SAVE: 1 writes the head office count, 2 writes the
+            ' m본사지점구분 selects the save path in SAVE: 1 writes the head office count, 2 writes the
             ' branch count for the code in lb거래처코드.
-            alsz = 1
+            m본사지점구분 = 1
             Me.Text = "실사입력---(본사)"
         Else
-            alsz = 2
+            m본사지점구분 = 2
             Me.Text = "실사입력---( " & Me.cb지점.Text
         End If
 
@@ -244,8 +244,8 @@ Partial Public Class SILSA
         Fps대분류.Columns(0).Width = 40
         Fps대분류.Columns(1).Width = 200
 
-        altd = New fp유틸(fp)
-        With altd
+        mFp유틸 = New fp유틸(fp)
+        With mFp유틸
             .spFIELD = New String(,) {{"품목코드", "", ""}, _
                                       {"품명", "", ""}, _
                                       {"단위", "", ""}, _
@@ -271,10 +271,10 @@ Partial Public Class SILSA
 
         fpS.SelectionPolicy = FarPoint.Win.Spread.Model.SelectionPolicy.Single
         fpS.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
-        fpS.ColumnHeader.Cells(0, altd.pos("환산율", True, True), 0, altd.pos("단위", True, True)).ForeColor = Color.Blue
-        fpS.Columns(altd.pos("품목코드", True, True), altd.pos("단위", True, True)).BackColor = Color.PaleGreen
-        fpS.ColumnHeader.Cells(0, altd.pos("대수량", True, True), 0, altd.pos("단위2", True, True)).ForeColor = Color.Blue
-        fpS.Columns(altd.pos("대수량", True, True), altd.pos("단위2", True, True)).BackColor = Color.PaleGreen
+        fpS.ColumnHeader.Cells(0, mFp유틸.pos("환산율", True, True), 0, mFp유틸.pos("단위", True, True)).ForeColor = Color.Blue
+        fpS.Columns(mFp유틸.pos("품목코드", True, True), mFp유틸.pos("단위", True, True)).BackColor = Color.PaleGreen
+        fpS.ColumnHeader.Cells(0, mFp유틸.pos("대수량", True, True), 0, mFp유틸.pos("단위2", True, True)).ForeColor = Color.Blue
+        fpS.Columns(mFp유틸.pos("대수량", True, True), mFp유틸.pos("단위2", True, True)).BackColor = Color.PaleGreen
         fpS.FrozenColumnCount = 3
         fpS.Columns(0, fpS.ColumnCount - 1).AllowAutoSort = True
 
@@ -290,14 +290,14 @@ Partial Public Class SILSA
 
         If xTEST = False Then
             ' Unless xTEST is set, every column from import to the last one is hidden.
-            fpS.Columns(altd.pos("import", True, True), fpS.Columns.Count - 1).Visible = False
+            fpS.Columns(mFp유틸.pos("import", True, True), fpS.Columns.Count - 1).Visible = False
         End If
     End Sub
     Private Sub coSTART(ByVal a As Boolean)
         ' When a is True, the 판매단위–환산율 and 대수량–단위2 ranges are unlocked and the grid enters edit
         ' mode; when False, they are locked.
-        fpS.Columns(altd.pos("판매단위", True, True), altd.pos("환산율", True, True)).Locked = Not a
-        fpS.Columns(altd.pos("대수량", True, True), altd.pos("단위2", True, True)).Locked = Not a
+        fpS.Columns(mFp유틸.pos("판매단위", True, True), mFp유틸.pos("환산율", True, True)).Locked = Not a
+        fpS.Columns(mFp유틸.pos("대수량", True, True), mFp유틸.pos("단위2", True, True)).Locked = Not a
         fp.EditMode = a
     End Sub
     Private Sub Fp대분류_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles Fp대분류.EnterCell
@@ -326,15 +326,15 @@ Partial Public Class SILSA
         r = fpS.ActiveRowIndex : c = fpS.ActiveColumnIndex
 
         ' Marks the row as changed. SAVE writes only rows whose import cell is not empty.
-        fpS.Cells(r, altd.pos("import", True, True)).Text = "1"
+        fpS.Cells(r, mFp유틸.pos("import", True, True)).Text = "1"
 
-        If c = altd.pos("실사량", True, True) Then
+        If c = mFp유틸.pos("실사량", True, True) Then
             ' Difference is counted minus book stock, formatted with xxPICEA. For example, a count
             ' of 12 against book stock of 15 gives -3.
-            fpS.Cells(r, altd.pos("차이량", True, True)).Text = TRA(drVAL(fpS.Cells(r, altd.pos("실사량", True, True)).Text, True) - drVAL(fpS.Cells(r, altd.pos("전산재고량", True, True)).Text, True), xxPICEA, "", -1, -1)
+            fpS.Cells(r, mFp유틸.pos("차이량", True, True)).Text = TRA(drVAL(fpS.Cells(r, mFp유틸.pos("실사량", True, True)).Text, True) - drVAL(fpS.Cells(r, mFp유틸.pos("전산재고량", True, True)).Text, True), xxPICEA, "", -1, -1)
         End If
         ' Cleared again at the end of SAVE.
-        alsx = True
+        is저장허용 = True
     End Sub
     Private Sub fp_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
         fp.EditMode = True
@@ -356,22 +356,22 @@ Partial Public Class SILSA
         r = fpS.ColumnHeader.RowCount - 1
         k = e.ColumnList(0).Column
 
-        If altd.spFIELD.GetUpperBound(0) > -1 Then
+        If mFp유틸.spFIELD.GetUpperBound(0) > -1 Then
             ' When a defined column with a format is resized, every other defined column with the
             ' same format gets the same width. For example, widening 원산지 also widens 제조사, 공급사,
             ' 결산정보등록 and 예비.
-            If altd.spFIELD.GetUpperBound(0) >= k AndAlso altd.spFIELD(k, 1) <> "" Then
-                For i = 0 To altd.spFIELD.GetUpperBound(0)
+            If mFp유틸.spFIELD.GetUpperBound(0) >= k AndAlso mFp유틸.spFIELD(k, 1) <> "" Then
+                For i = 0 To mFp유틸.spFIELD.GetUpperBound(0)
                     If i <> k Then
-                        If altd.spFIELD(k, 1) = altd.spFIELD(i, 1) Then
+                        If mFp유틸.spFIELD(k, 1) = mFp유틸.spFIELD(i, 1) Then
                             fpS.ColumnHeader.Cells(r, i).Column.Width = fpS.ColumnHeader.Cells(r, k).Column.Width
                         End If
                     End If
                 Next i
-            ElseIf k > altd.spFIELD.GetUpperBound(0) Then
+            ElseIf k > mFp유틸.spFIELD.GetUpperBound(0) Then
                 ' A resized column beyond the defined fields passes its width to all other
                 ' extension columns.
-                For i = altd.spFIELD.GetUpperBound(0) + 1 To fpS.ColumnCount - 1
+                For i = mFp유틸.spFIELD.GetUpperBound(0) + 1 To fpS.ColumnCount - 1
                     If i <> k Then
                         fpS.ColumnHeader.Cells(r, i).Column.Width = fpS.ColumnHeader.Cells(r, k).Column.Width
                     End If
@@ -397,13 +397,13 @@ Partial Public Class SILSA
         mysql = Conn.CreateCommand
 
         For i = 0 To fpS.RowCount - 1
-            j1 = drVAL(fpS.Cells(i, altd.pos("재고월", True, True)).Text, True)
-            j = fpS.Cells(i, altd.pos("products_idx", True, True)).Value
-            k = fpS.Cells(i, altd.pos("제조번호", True, True)).Text.Trim
-            n = drVAL(fpS.Cells(i, altd.pos("실사량", True, True)).Text, True)
-            If Me.fpS.Cells(i, altd.pos("import", True, True)).Text <> "" Then
+            j1 = drVAL(fpS.Cells(i, mFp유틸.pos("재고월", True, True)).Text, True)
+            j = fpS.Cells(i, mFp유틸.pos("products_idx", True, True)).Value
+            k = fpS.Cells(i, mFp유틸.pos("제조번호", True, True)).Text.Trim
+            n = drVAL(fpS.Cells(i, mFp유틸.pos("실사량", True, True)).Text, True)
+            If Me.fpS.Cells(i, mFp유틸.pos("import", True, True)).Text <> "" Then
                 '*********
-                If alsz = 1 Then
+                If m본사지점구분 = 1 Then
                     ' Head office counts go to jago, keyed by the row's products_idx.
                     mysql.CommandText = "update jago set 본사실사량 = " & n & " where 재고번호 = " & j
                 Else
@@ -435,7 +435,7 @@ Partial Public Class SILSA
         ' The save is logged under the selected category name, and the grid is then cleared and
         ' relocked.
         Call F작업로그기록(Conn, Me.lb대분류명.Text, "에 대해서", False, "", 0, "실사자료저장")
-        Conn.Close() : alsx = False
+        Conn.Close() : is저장허용 = False
         Call coFORM()
     End Sub
 End Class

@@ -239,8 +239,8 @@ Partial Public Class SILSA
         conn.Close()
 
         MsgBox("" & dt_header.DefaultView.Count & "")
-        ' The screen is reloaded through altw, the same call bt자료호출_Click uses.
-        altw()
+        ' The screen is reloaded through F실사목록읽기, the same call bt자료호출_Click uses.
+        F실사목록읽기()
         Finally
         conn.Close()
         Me.Cursor = Cursors.Arrow
@@ -321,8 +321,8 @@ Partial Public Class SILSA
     End Sub
 
     Private Sub bt전표발행_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt전표발행.Click
-        ' The completion message appears only when alub returns True.
-        If alub("전표발행처리!") = True Then
+        ' The completion message appears only when F전표발행처리 returns True.
+        If F전표발행처리("전표발행처리!") = True Then
             MsgBox("전표발행처리 완료", MsgBoxStyle.OkOnly, Nothing)
         End If
     End Sub
@@ -337,7 +337,7 @@ Partial Public Class SILSA
             End If
         End If
 
-        altw()
+        F실사목록읽기()
 
         ' Voucher issue and the grid are enabled only after a load. Changing the category option
         ' or the carry-over year disables them again, so a voucher cannot be issued from data
@@ -346,12 +346,12 @@ Partial Public Class SILSA
         fp.Enabled = True
     End Sub
 
-    Private Sub aluu()
+    Private Sub cmPDA표시()
         Dim pt As New Point(0, 0)
         cmPDA.Show(bt불러오기, pt)
     End Sub
 
-    Private Sub aluv()
+    Private Sub cm핸디터미널표시()
         Dim pt As New Point(0, 0)
         cm핸디터미널.Show(bt불러오기, pt)
     End Sub
@@ -378,11 +378,11 @@ Partial Public Class SILSA
         Dim i As Integer
 
         ' The search scans from the top for the first row where drAT returns a positive value. It
-        ' compares the upper-cased search text with the cell in the column that altd.pos picks for
+        ' compares the upper-cased search text with the cell in the column that mFp유틸.pos picks for
         ' the cb검색 category. That row is selected and centred.
         With fpS
             For i = 0 To .RowCount - 1
-                If drAT(tb품명.Text.Trim.ToUpper, .Cells(i, altd.pos(str분류, True, True)).Text.ToUpper, False) > 0 Then
+                If drAT(tb품명.Text.Trim.ToUpper, .Cells(i, mFp유틸.pos(str분류, True, True)).Text.ToUpper, False) > 0 Then
                     .SetActiveCell(i, 0) : .AddSelection(i, 0, 1, 1)
                     fp.ShowRow(0, i, FarPoint.Win.Spread.VerticalPosition.Center)
 
@@ -403,7 +403,7 @@ Partial Public Class SILSA
             ' The repeat search starts just after the active row, so each click moves to the next
             ' match. It does not wrap to the top. It ends at the message below.
             For i = .ActiveRowIndex + 1 To .RowCount - 1
-                If drAT(tb품명.Text.Trim.ToUpper, .Cells(i, altd.pos(str분류, True, True)).Text.ToUpper, False) > 0 Then
+                If drAT(tb품명.Text.Trim.ToUpper, .Cells(i, mFp유틸.pos(str분류, True, True)).Text.ToUpper, False) > 0 Then
                     .SetActiveCell(i, 0) : .AddSelection(i, 0, 1, 1)
                     fp.ShowRow(0, i, FarPoint.Win.Spread.VerticalPosition.Center)
 

@@ -24,8 +24,8 @@ Partial Public Class SILSA
         ' The new form is added to the shared config.al독립폼 list, paired with an empty string,
         ' before it is shown.
         config.al독립폼.Add(New Object() {aa, ""})
-        aa.spFIELD = altd.spFIELD
-        aa.spEXTEND = altd.spEXTEND
+        aa.spFIELD = mFp유틸.spFIELD
+        aa.spEXTEND = mFp유틸.spEXTEND
         aa.Text = "재고조정리스트"
 
         c출력형식 = ""
@@ -44,7 +44,7 @@ Partial Public Class SILSA
 
         ' Columns(from, to) is a range, so every column from the lot number position through the
         ' current stock position is hidden in the printout.
-        aa.fp.Sheets(0).Columns(altd.pos("로트번호", True, True), altd.pos("현재고", True, True)).Visible = False
+        aa.fp.Sheets(0).Columns(mFp유틸.pos("로트번호", True, True), mFp유틸.pos("현재고", True, True)).Visible = False
 
         ' The target grid is sized first so each source row has a row to receive it. Cells are
         ' copied as text, so the printout shows the values as the grid displays them.
@@ -101,16 +101,16 @@ Partial Public Class SILSA
 
                     With Fp외부.Sheets(0)
                         For i = 3 To .RowCount - 1
-                            a수량 = CInt(drVAL(.Cells(i, altd.pos("수량", True, True)).Text, True))
+                            a수량 = CInt(drVAL(.Cells(i, mFp유틸.pos("수량", True, True)).Text, True))
                             If a수량 > 0 Then
-                                c로트 = .Cells(i, altd.pos("로트", True, True)).Text
-                                ii = .Cells(i, altd.pos("유통기간", True, True)).Text
+                                c로트 = .Cells(i, mFp유틸.pos("로트", True, True)).Text
+                                ii = .Cells(i, mFp유틸.pos("유통기간", True, True)).Text
 
                                 For j = 0 To fpS.RowCount - 1
-                                    If a수량 = drVAL(fpS.Cells(j, altd.pos("품목코드", True, True)).Text, True) Then
-                                        fpS.Cells(j, altd.pos("조정사유", True, True)).Text = "초기화"
-                                        fpS.Cells(j, altd.pos("로트번호", True, True)).Text = c로트
-                                        fpS.Cells(j, altd.pos("유통기간", True, True)).Text = ii
+                                    If a수량 = drVAL(fpS.Cells(j, mFp유틸.pos("품목코드", True, True)).Text, True) Then
+                                        fpS.Cells(j, mFp유틸.pos("조정사유", True, True)).Text = "초기화"
+                                        fpS.Cells(j, mFp유틸.pos("로트번호", True, True)).Text = c로트
+                                        fpS.Cells(j, mFp유틸.pos("유통기간", True, True)).Text = ii
                                         b초기화사용 = True
                                         ' Only the first matching grid row is filled. A later
                                         ' sheet row that matches the same grid row overwrites its
@@ -325,11 +325,11 @@ Partial Public Class SILSA
 
         MainUt.MISUCHECK("", DTOC(dt1.Value, False, 0), Nothing)
 
-        ' Re-selects the first cell of the active category row so that altw reloads the grid. The
+        ' Re-selects the first cell of the active category row so that F실사목록읽기 reloads the grid. The
         ' final count is the number of rows the query returned.
         j1 = Fps대분류.ActiveRowIndex
         Fps대분류.SetActiveCell(j1, 0)
-        Call altw()
+        Call F실사목록읽기()
         MsgBox("미사용로트 0 초기화완료건수:" + CStr(dt2.Rows.Count), MsgBoxStyle.Information, "로트초기화")
     End Sub
 End Class

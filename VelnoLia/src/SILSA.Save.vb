@@ -12,17 +12,17 @@ Partial Public Class SILSA
     ''' <summary>
     ''' When True, F자료저장 calls SAVE; otherwise saving does nothing.
     ''' </summary>
-    Private alsx As Boolean
+    Private is저장허용 As Boolean
     ''' <summary>
     ''' A value of 1 selects the head office path (C본사재고, table 본사재고); any other value selects the
     ''' branch path.
     ''' </summary>
-    Private alsz As Integer
+    Private m본사지점구분 As Integer
     ''' <summary>
-    ''' altd.pos turns a column name into a spread column index, so columns can move in the designer
+    ''' mFp유틸.pos turns a column name into a spread column index, so columns can move in the designer
     ''' without changing this code.
     ''' </summary>
-    Private altd As fp유틸 'spread에서 컬럼명을 읽기 위해서 필요함
+    Private mFp유틸 As fp유틸 'spread에서 컬럼명을 읽기 위해서 필요함
     '=================================================================================================================
     Public Sub F버튼(ByVal isGood As Boolean)
         ' The process button and both grids are enabled or disabled together, so a branch without
@@ -33,11 +33,11 @@ Partial Public Class SILSA
     End Sub
 
     ''' <summary>
-    ''' altw rebuilds the grid: it saves pending edits, loads grouped stock into DT2, loads
+    ''' F실사목록읽기 rebuilds the grid: it saves pending edits, loads grouped stock into DT2, loads
     ''' per-branch detail into t on the branch path, then fills one spread row per DT2 row and
     ''' unlocks the editable columns.
     ''' </summary>
-    Private Sub altw()
+    Private Sub F실사목록읽기()
         ' This runs before RowCount is reset, so edits reach altv while the grid still holds them.
         F자료저장() '변경된 내역이 있으면 자동저장
         Dim 년 As Integer = dt1.Value.Year
@@ -82,7 +82,7 @@ Partial Public Class SILSA
         Dim idx As Integer
 
         ' On the head office path the buttons are always enabled and t stays an empty table.
-        If alsz = 1 Then
+        If m본사지점구분 = 1 Then
             t = New DataTable
             본사재고 = New C본사재고(t)
             본사재고.ddate조건 = util.DTOC(dt1.Value)
@@ -136,51 +136,51 @@ Partial Public Class SILSA
                 ' mCode and not storage order.
                 row = DT2.DefaultView.Item(x)
 
-                .Cells(x, altd.pos("iCust")).Text = row("iCust")
-                .Cells(x, altd.pos("vCrNo")).Text = row("vCrNo")
-                .Cells(x, altd.pos("vnam1")).Text = row("vnam1")
-                .Cells(x, altd.pos("ano1")).Text = row("ano1")
+                .Cells(x, mFp유틸.pos("iCust")).Text = row("iCust")
+                .Cells(x, mFp유틸.pos("vCrNo")).Text = row("vCrNo")
+                .Cells(x, mFp유틸.pos("vnam1")).Text = row("vnam1")
+                .Cells(x, mFp유틸.pos("ano1")).Text = row("ano1")
                 ' Counted stock starts equal to system stock, so 차액 is zero until the user edits
                 ' 실재고.
-                .Cells(x, altd.pos("실재고")).Text = row("현재고")
-                .Cells(x, altd.pos("시스템재고")).Text = row("현재고")
-                If alsz = 1 Then
-                    .Cells(x, altd.pos("mp단가")).Text = util.TRA(util.NullToNum(row("mp단가")), config.xxPICEA)
-                    .Cells(x, altd.pos("MI단가")).Text = util.TRA(util.NullToNum(row("MI단가")), config.xxPICEA)
+                .Cells(x, mFp유틸.pos("실재고")).Text = row("현재고")
+                .Cells(x, mFp유틸.pos("시스템재고")).Text = row("현재고")
+                If m본사지점구분 = 1 Then
+                    .Cells(x, mFp유틸.pos("mp단가")).Text = util.TRA(util.NullToNum(row("mp단가")), config.xxPICEA)
+                    .Cells(x, mFp유틸.pos("MI단가")).Text = util.TRA(util.NullToNum(row("MI단가")), config.xxPICEA)
                 End If
                 ' Find returns -1 when there is no match; the price, quantity and balance columns
                 ' are then left unset for that row.
                 idx = t.DefaultView.Find(row("vCrNo"))
                 If row("bQty") <> 99 AndAlso idx > -1 Then
                     Dim row2 As DataRowView = t.DefaultView.Item(idx)
-                    .Cells(x, altd.pos("mp단가")).Text = util.TRA(util.NullToNum(row2("ep단가")), config.xxPICEA)
-                    .Cells(x, altd.pos("MI단가")).Text = util.TRA(util.NullToNum(row2("ip단가")), config.xxPICEA)
-                    If alsz = 1 Then
-                        .Cells(x, altd.pos("대당수량")).Text = util.NullToNum(row2("bQty"))
+                    .Cells(x, mFp유틸.pos("mp단가")).Text = util.TRA(util.NullToNum(row2("ep단가")), config.xxPICEA)
+                    .Cells(x, mFp유틸.pos("MI단가")).Text = util.TRA(util.NullToNum(row2("ip단가")), config.xxPICEA)
+                    If m본사지점구분 = 1 Then
+                        .Cells(x, mFp유틸.pos("대당수량")).Text = util.NullToNum(row2("bQty"))
                     Else
-                        .Cells(x, altd.pos("대당수량")).Text = util.NullToNum(row2("bQty"))
-                        .Cells(x, altd.pos("전잔량")).Text = util.TRA(util.NullToNum(row2("txAmt")), config.xxPICEA)
-                        .Cells(x, altd.pos("현잔량")).Text = util.TRA(util.NullToNum(row2("tiAmt")), config.xxPICEA)
+                        .Cells(x, mFp유틸.pos("대당수량")).Text = util.NullToNum(row2("bQty"))
+                        .Cells(x, mFp유틸.pos("전잔량")).Text = util.TRA(util.NullToNum(row2("txAmt")), config.xxPICEA)
+                        .Cells(x, mFp유틸.pos("현잔량")).Text = util.TRA(util.NullToNum(row2("tiAmt")), config.xxPICEA)
                     End If
                     row2 = Nothing
                 End If
                 ' 차액 is counted minus system stock, e.g. counted 8 and system 10 give -2,
                 ' formatted with xxPICEA.
-                .Cells(x, altd.pos("차액")).Text = util.TRA(util.drVAL(.Cells(x, altd.pos("실재고")).Text) - util.drVAL(.Cells(x, altd.pos("시스템재고")).Text), config.xxPICEA)
+                .Cells(x, mFp유틸.pos("차액")).Text = util.TRA(util.drVAL(.Cells(x, mFp유틸.pos("실재고")).Text) - util.drVAL(.Cells(x, mFp유틸.pos("시스템재고")).Text), config.xxPICEA)
                 If 점검 Then
                     ' 1 looks up the last purchase price as of the chosen date, 2 writes 0, and
                     ' any other value takes wonfamt from the row.
                     Select Case util.cfg숫자("존재확인체크")
                         Case 1
-                            .Cells(x, altd.pos("기존단가")).Text = F최종매입단가(Connection, util.DTOC(dt1.Value), row("iCust"), util.NullToNum(row("vCrNo")))
+                            .Cells(x, mFp유틸.pos("기존단가")).Text = F최종매입단가(Connection, util.DTOC(dt1.Value), row("iCust"), util.NullToNum(row("vCrNo")))
                         Case 2
-                            .Cells(x, altd.pos("기존단가")).Text = 0
+                            .Cells(x, mFp유틸.pos("기존단가")).Text = 0
                         Case Else
-                            .Cells(x, altd.pos("기존단가")).Text = util.TRA(util.NullToNum(row("wonfamt")), config.xxPICPR)
+                            .Cells(x, mFp유틸.pos("기존단가")).Text = util.TRA(util.NullToNum(row("wonfamt")), config.xxPICPR)
                     End Select
                 End If
                 ' 매입가 is always cleared so the user enters it fresh.
-                .Cells(x, altd.pos("매입가")).Text = ""
+                .Cells(x, mFp유틸.pos("매입가")).Text = ""
                 row = Nothing
             Next
             End With
@@ -189,25 +189,25 @@ Partial Public Class SILSA
         End Try
         ' Both ranges run between named columns, so every column from 기존단가 to 매입가 and from 실재고 to
         ' 비고 becomes editable.
-        fpS.Columns(altd.pos("기존단가"), altd.pos("매입가")).Locked = False
-        fpS.Columns(altd.pos("실재고"), altd.pos("비고")).Locked = False
+        fpS.Columns(mFp유틸.pos("기존단가"), mFp유틸.pos("매입가")).Locked = False
+        fpS.Columns(mFp유틸.pos("실재고"), mFp유틸.pos("비고")).Locked = False
         fp.EditMode = True
 
         Me.Cursor = Cursors.Arrow
     End Sub
 
     ''' <summary>
-    ''' Saving (SAVE) only happens when alsx is set, and the result is always True.
+    ''' Saving (SAVE) only happens when is저장허용 is set, and the result is always True.
     ''' </summary>
     Public Function F자료저장(Optional is단가모드 As Boolean = False) As Boolean
-        If alsx Then SAVE() '지점실사에서만
+        If is저장허용 Then SAVE() '지점실사에서만
         Return True
     End Function
     ''' <summary>
-    ''' altx writes counted stock back in the mode named by a; it returns False when no category is
+    ''' F재고수량변경 writes counted stock back in the mode named by a; it returns False when no category is
     ''' chosen or the user declines, and True after the write loop.
     ''' </summary>
-    Private Function altx(ByVal a As String) As Boolean
+    Private Function F재고수량변경(ByVal a As String) As Boolean
         F자료저장() '변경된 내역이 있으면 자동저장
         If rd대분류별처리.Checked AndAlso util.drVAL(lb대분류코드.Text) = 0 Then
             MsgBox("대분류를 선택하세요")
@@ -218,7 +218,7 @@ Partial Public Class SILSA
                 "실재고를 변경처리 하시겠습니까?", MsgBoxStyle.YesNo, "확인") = MsgBoxResult.No Then Exit Function
         End If
 
-        altw()
+        F실사목록읽기()
 
         '-----------------
         Dim 번호 As Integer
@@ -235,11 +235,11 @@ Partial Public Class SILSA
         Try
         With fpS
             For i = 0 To .RowCount - 1
-                번호 = util.drVAL(.Cells(i, altd.pos("경과일")).Text)
+                번호 = util.drVAL(.Cells(i, mFp유틸.pos("경과일")).Text)
                 ' The idx column holds the key used for 본사재고.VCRNO and for viCrNo.iCust; 경과일 holds
                 ' the existing viCrNo record number, 0 when none.
-                idx = CInt(.Cells(i, altd.pos("idx")).Value)
-                qty = util.drVAL(.Cells(i, altd.pos("실재고")).Text)
+                idx = CInt(.Cells(i, mFp유틸.pos("idx")).Value)
+                qty = util.drVAL(.Cells(i, mFp유틸.pos("실재고")).Text)
                 ' 전부수량변경 uses the count as is, 양수만수량변경 turns a negative count into 0 (-3 becomes
                 ' 0, 5 stays 5), and 마이너스 sets 0.
                 Select Case a
@@ -252,7 +252,7 @@ Partial Public Class SILSA
                 End Select
                 ' Head office rows update 본사재고.wonFamt directly, with no check for an existing
                 ' record.
-                If alsz = 1 Then
+                If m본사지점구분 = 1 Then
                     comm.CommandText = "update 본사재고 set wonFamt=" & 목표량 & _
                             " where VCRNO=" & idx
                     comm.ExecuteNonQuery()
@@ -296,7 +296,7 @@ Partial Public Class SILSA
             conn.Close()
             ' Reloading shows the written quantities, and slip issuing is enabled only after a
             ' processing run.
-            altw()
+            F실사목록읽기()
             bt전표발행.Enabled = True
             fp.Enabled = True
         End With
@@ -306,15 +306,15 @@ Partial Public Class SILSA
         End Try
         Return True
     End Function
-    Private Sub alty(sender As Object, e As EventArgs) Handles ctm현재고복사.Click
-        ' Each menu item passes a fixed mode string, and its message appears only when altx
+    Private Sub ctm현재고복사_Click(sender As Object, e As EventArgs) Handles ctm현재고복사.Click
+        ' Each menu item passes a fixed mode string, and its message appears only when F재고수량변경
         ' returns True.
-        If altx("전부수량변경") Then MsgBox("본사 및 지점재고가 변경 처리 되었습니다.", MsgBoxStyle.OkOnly, Nothing)
+        If F재고수량변경("전부수량변경") Then MsgBox("본사 및 지점재고가 변경 처리 되었습니다.", MsgBoxStyle.OkOnly, Nothing)
     End Sub
-    Private Sub altz(sender As Object, e As EventArgs) Handles ctm현재고복사0.Click
-        If altx("마이너스") Then MsgBox("마이너스의 재고량이 0으로 변경 되었습니다.", MsgBoxStyle.OkOnly, Nothing)
+    Private Sub ctm현재고복사0_Click(sender As Object, e As EventArgs) Handles ctm현재고복사0.Click
+        If F재고수량변경("마이너스") Then MsgBox("마이너스의 재고량이 0으로 변경 되었습니다.", MsgBoxStyle.OkOnly, Nothing)
     End Sub
-    Private Sub alua(sender As Object, e As EventArgs) Handles ctm제로.Click
-        If altx("양수만수량변경") Then MsgBox("양수의 재고량만 변경 되었습니다.", MsgBoxStyle.OkOnly, Nothing)
+    Private Sub ctm제로_Click(sender As Object, e As EventArgs) Handles ctm제로.Click
+        If F재고수량변경("양수만수량변경") Then MsgBox("양수의 재고량만 변경 되었습니다.", MsgBoxStyle.OkOnly, Nothing)
     End Sub
 End Class

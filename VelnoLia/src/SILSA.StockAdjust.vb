@@ -61,8 +61,8 @@ Partial Public Class SILSA
             For i = 0 To fpS.RowCount - 1
                 ' nHH holds the row key NDBIDX here, so each update targets exactly one ledger
                 ' row.
-                nHH = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NDBIDX", True, True)).Text, True)
-                dSILSA = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NQTRECP", True, True)).Text, True)
+                nHH = util.drVAL(fpS.Cells(i, mFp유틸.pos("Fjan.NDBIDX", True, True)).Text, True)
+                dSILSA = util.drVAL(fpS.Cells(i, mFp유틸.pos("Fjan.NQTRECP", True, True)).Text, True)
                 cmd.Parameters("@QT").Value = dSILSA
                 cmd.CommandText = "update " & sTableNM & " set NQTRECP= @QT where NDBIDX=" & nHH
                 ' The first failing row ends the loop and returns False; rows updated before it
@@ -119,12 +119,12 @@ Partial Public Class SILSA
             cmd.Parameters.Add("@NVAT", OleDbType.VarChar, 255)
             cmd.Parameters.Add("@NCODEB", OleDbType.Integer)
             For i = 0 To fpS.RowCount - 1
-                nDBIDX = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NDBIDX", True, True)).Text, True)
-                dSILSA = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NQTRECP", True, True)).Text, True)
-                dOLDCHA = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NQTTTOT", True, True)).Text, True)   ' 원장 기존 차변 총수량
+                nDBIDX = util.drVAL(fpS.Cells(i, mFp유틸.pos("Fjan.NDBIDX", True, True)).Text, True)
+                dSILSA = util.drVAL(fpS.Cells(i, mFp유틸.pos("Fjan.NQTRECP", True, True)).Text, True)
+                dOLDCHA = util.drVAL(fpS.Cells(i, mFp유틸.pos("Fjan.NQTTTOT", True, True)).Text, True)   ' 원장 기존 차변 총수량
                 ' dCHAQT comes from the NPRICEB column and is written as MQTSEL and used as the
                 ' multiplier for NSILAV.
-                dCHAQT = util.drVAL(fpS.Cells(i, altd.pos("Fjan.NPRICEB", True, True)).Text, True)
+                dCHAQT = util.drVAL(fpS.Cells(i, mFp유틸.pos("Fjan.NPRICEB", True, True)).Text, True)
                 cmd.Parameters("@HH").Value = nSeq
                 cmd.Parameters("@GB1").Value = 0
                 cmd.Parameters("@TRDT").Value = util.DTOC(dt1.Value, False, 0)
@@ -174,7 +174,7 @@ Partial Public Class SILSA
         Ret = Fps대분류.ActiveRowIndex
         F자료저장(False)
         Fps대분류.SetActiveCell(Ret, 0)
-        altw()
+        F실사목록읽기()
         Return True
     End Function
 
@@ -184,7 +184,7 @@ Partial Public Class SILSA
     ''' </summary>
     Private Sub ctm현재고반영_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles ctm현재고반영.Click
-        altw()
+        F실사목록읽기()
         If F현재고조정("현재고반영") Then MsgBox("정상적으로 처리되었습니다!")
     End Sub
 
@@ -298,7 +298,7 @@ Partial Public Class SILSA
         If fpS.RowCount = 0 Then Exit Sub
         Dim ACT As Integer
         ACT = fpS.ActiveRowIndex
-        n수정중행 = fpS.Cells(ACT, altd.pos("Fjan.NCODEB", True, True)).Value
+        n수정중행 = fpS.Cells(ACT, mFp유틸.pos("Fjan.NCODEB", True, True)).Value
         If n수정중행 = 0 Then
             MsgBox("선택된 자료에서는 실행하실 수 없습니다.")
             Exit Sub
@@ -315,7 +315,7 @@ Partial Public Class SILSA
         If fpS.RowCount = 0 Then Exit Sub
         Dim ROW As Integer
         ROW = e.Row
-        n수정중행 = fpS.Cells(ROW, altd.pos("Fjan.NCODEB", True, True)).Value
+        n수정중행 = fpS.Cells(ROW, mFp유틸.pos("Fjan.NCODEB", True, True)).Value
         If e.Button = MouseButtons.Right Then
             fpS.SetActiveCell(ROW, 0)
             fpS.AddSelection(ROW, 0, 1, 1)
@@ -333,7 +333,7 @@ Partial Public Class SILSA
             n수정중행 = 0
             Exit Sub
         End If
-        n수정중행 = fpS.Cells(ACT, altd.pos("Fjan.NCODEB", True, True)).Value
+        n수정중행 = fpS.Cells(ACT, mFp유틸.pos("Fjan.NCODEB", True, True)).Value
     End Sub
 
     ''' <summary>
@@ -502,7 +502,7 @@ Partial Public Class SILSA
 
         MsgBox("변환이 완료되었습니다.")
 
-        altw()
+        F실사목록읽기()
 
         Me.Cursor = Cursors.Arrow
 
