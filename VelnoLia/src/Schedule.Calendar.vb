@@ -12,52 +12,52 @@ Imports FarPoint.Win.Spread
 Partial Public Class Schedule
     Inherits System.Windows.Forms.Form
 
-    Private akqg As System.Drawing.Font                     '달력 글자 fonT
-    Private akqh As System.Drawing.Font                     '이전달/다음달 날짜 fonT
+    Private m달력폰트 As System.Drawing.Font                     '달력 글자 fonT
+    Private m이전다음달폰트 As System.Drawing.Font                     '이전달/다음달 날짜 fonT
     ''' <summary>
     ''' Six week rows by seven weekday columns of date strings from DTOC4. Week i matches
     ''' month-sheet row i*2.
     ''' </summary>
-    Private akqk(,) As String                   '월간 배열에 일자
+    Private a월간일자(,) As String                   '월간 배열에 일자
     ''' <summary>
-    ''' The 42 entries of akqk in row-major order, so index = week*7 + weekday.
+    ''' The 42 entries of a월간일자 in row-major order, so index = week*7 + weekday.
     ''' </summary>
-    Private akql() As String                      '주간 배열에 일자
+    Private a주간일자() As String                      '주간 배열에 일자
     ''' <summary>
     ''' Set to True by every day-grid edit handler that writes "수정" into the save column.
     ''' </summary>
-    Private akqm As Boolean                 '키보드 || 값변경시 재계산
+    Private is값변경 As Boolean                 '키보드 || 값변경시 재계산
     ''' <summary>
     ''' Column of the day-grid cell last entered or button-clicked. EditModeOn reads it to style the
     ''' memo editor.
     ''' </summary>
-    Private akqs As Integer                       'dayS Edit Column저장변수(EditModeOn)
+    Private n편집열 As Integer                       'dayS Edit Column저장변수(EditModeOn)
 
     ''' <summary>
     ''' Day-grid column indexes. A button click in any of them marks the row as changed.
     ''' </summary>
     Private akqw, akqx, akqy As Integer                  '제목, 체크,  읽기쓰기 전용변수
-    Private akrb As Integer                         '구분
-    Private akrd As Integer                '메모(제목 + 메모)
-    Private akrf As Integer                '저장
+    Private col구분 As Integer                         '구분
+    Private col메모 As Integer                '메모(제목 + 메모)
+    Private col저장 As Integer                '저장
     ''' <summary>
     ''' Labels indexed by the combo's selected index, so their order must match the combo's item
     ''' order.
     ''' </summary>
-    Private akrk() As String                      '구분
-    Dim aksa As CSchedule            '일정 class -> 달력처리
+    Private a구분명() As String                      '구분
+    Dim m일정 As CSchedule            '일정 class -> 달력처리
 
-    Dim aksd As System.Drawing.Color            '이전달/다음달 날짜 배경색
-    Dim aksf As System.Drawing.Color            '해당월 날짜 배경색
-    Dim aksg As System.Drawing.Color            '공휴일, 일요일 날짜 폰트색
+    Dim c이전다음달배경 As System.Drawing.Color            '이전달/다음달 날짜 배경색
+    Dim c해당월배경 As System.Drawing.Color            '해당월 날짜 배경색
+    Dim c공휴일글자 As System.Drawing.Color            '공휴일, 일요일 날짜 폰트색
     ''' <summary>
     ''' Colors for the virtual-clock day: date row and contents row.
     ''' </summary>
-    Dim aksh, aksi As System.Drawing.Color            '가상시계
+    Dim c가상시계날짜, c가상시계내용 As System.Drawing.Color            '가상시계
     ''' <summary>
     ''' Annual-leave schedule rows. Refilled on every F기념일표시 call for the two matching branches.
     ''' </summary>
-    Dim aksk As System.Data.DataTable           '연차
+    Dim dt연차 As System.Data.DataTable           '연차
 
 
 #Region "   날짜     "
@@ -94,9 +94,9 @@ Partial Public Class Schedule
                 ' Fills right to left with counts down from the previous month's last day. With a
                 ' 30-day previous month: 30, 29, 28, …
                 FpMonthS.Cells(0, i).Text = mylc - mycc
-                FpMonthS.Cells(0, i).Font = akqh
-                FpMonthS.Cells(0, i).BackColor = aksd
-                akqk(0, i) = DTOC4(New Date(mysbdt.Year, mysbdt.Month, CInt(FpMonthS.Cells(0, i).Text)), False)
+                FpMonthS.Cells(0, i).Font = m이전다음달폰트
+                FpMonthS.Cells(0, i).BackColor = c이전다음달배경
+                a월간일자(0, i) = DTOC4(New Date(mysbdt.Year, mysbdt.Month, CInt(FpMonthS.Cells(0, i).Text)), False)
                 mycc += 1
             Next
         Else
@@ -105,9 +105,9 @@ Partial Public Class Schedule
             mysr = 1 '시작행 : 1주부터 시작일경우
             For i = mysc - 1 To 0 Step -1
                 FpMonthS.Cells(0, i).Text = mylc - mycc
-                FpMonthS.Cells(0, i).Font = akqh
-                FpMonthS.Cells(0, i).BackColor = aksd
-                akqk(0, i) = DTOC4(New Date(mysbdt.Year, mysbdt.Month, CInt(FpMonthS.Cells(0, i).Text)), False)
+                FpMonthS.Cells(0, i).Font = m이전다음달폰트
+                FpMonthS.Cells(0, i).BackColor = c이전다음달배경
+                a월간일자(0, i) = DTOC4(New Date(mysbdt.Year, mysbdt.Month, CInt(FpMonthS.Cells(0, i).Text)), False)
                 mycc += 1
             Next
         End If
@@ -130,28 +130,28 @@ Partial Public Class Schedule
                 If mydd > mymd Then
                     mydd2 += 1
                     ' i runs 1 to 6, so (i-1)*2 is the even date row of week rows 0 to 5, and
-                    ' akqk(i-1, j) is its matching cell.
+                    ' a월간일자(i-1, j) is its matching cell.
                     FpMonthS.Cells((i - 1) * 2, j).Text = mydd2
-                    FpMonthS.Cells((i - 1) * 2, j).Font = akqh
-                    FpMonthS.Cells((i - 1) * 2, j).BackColor = aksd
-                    akqk(i - 1, j) = DTOC4(New Date(mysbed.Year, mysbed.Month, mydd2), False)
+                    FpMonthS.Cells((i - 1) * 2, j).Font = m이전다음달폰트
+                    FpMonthS.Cells((i - 1) * 2, j).BackColor = c이전다음달배경
+                    a월간일자(i - 1, j) = DTOC4(New Date(mysbed.Year, mysbed.Month, mydd2), False)
                 Else
                     FpMonthS.Cells((i - 1) * 2, j).Text = mydd
-                    FpMonthS.Cells((i - 1) * 2, j).Font = akqg
-                    FpMonthS.Cells((i - 1) * 2, j).BackColor = aksf
-                    akqk(i - 1, j) = DTOC4(New Date(dt1.Value.Year, dt1.Value.Month, mydd), False)
+                    FpMonthS.Cells((i - 1) * 2, j).Font = m달력폰트
+                    FpMonthS.Cells((i - 1) * 2, j).BackColor = c해당월배경
+                    a월간일자(i - 1, j) = DTOC4(New Date(dt1.Value.Year, dt1.Value.Month, mydd), False)
                 End If
             Next
         Next
 
         '주간 데이터 생성
-        ReDim akql(41)
+        ReDim a주간일자(41)
         ' VB procedure locals start at zero on each call, so mydd, mydd2 and mycc need no reset
         ' before their first use above. Only mydd is reused here as the flat index.
         mydd = 0
         For i = 0 To 5
             For j As Integer = 0 To 6
-                akql(mydd) = akqk(i, j)
+                a주간일자(mydd) = a월간일자(i, j)
                 mydd += 1
             Next
         Next
@@ -163,8 +163,8 @@ Partial Public Class Schedule
         F화면설정맨뒤(-1) '스케쥴 읽기 및 표시
         ' Bounds the period pickers to the whole visible grid, from the leading previous-month day
         ' to the trailing next-month day.
-        dt기간1.Value = CTOD(akql(0))
-        dt기간2.Value = CTOD(akql(akql.Length - 1))
+        dt기간1.Value = CTOD(a주간일자(0))
+        dt기간2.Value = CTOD(a주간일자(a주간일자.Length - 1))
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -172,58 +172,58 @@ Partial Public Class Schedule
     '주간날짜
     Private Sub F주간날짜표시()
         '날짜
-        FpWeekS.RowCount = 0 : FpWeekS.RowCount = akql.Length
+        FpWeekS.RowCount = 0 : FpWeekS.RowCount = a주간일자.Length
         ' Builds one week-sheet row per grid date, using the same 42 entries as the month sheet,
         ' and recolors each row from scratch.
         Dim mydd, i As Integer
-        For mydd = 0 To akql.Length - 1
-            FpWeekS.Cells(mydd, 0).Text = akql(mydd) & " : " & YOIL(CTOD(akql(mydd)), False) & "요일"
+        For mydd = 0 To a주간일자.Length - 1
+            FpWeekS.Cells(mydd, 0).Text = a주간일자(mydd) & " : " & YOIL(CTOD(a주간일자(mydd)), False) & "요일"
         Next
 
         '색깔 정리
-        For mydd = 0 To akql.Length - 1
+        For mydd = 0 To a주간일자.Length - 1
             FpWeekS.Cells(mydd, 0).ForeColor = Color.Black
-            FpWeekS.Cells(mydd, 0).BackColor = aksf
+            FpWeekS.Cells(mydd, 0).BackColor = c해당월배경
             FpWeekS.Cells(mydd, 1).BackColor = Color.White
             ' Weekends share the holiday font color, unlike the month sheet, where Saturday's
             ' color comes from configuration.
-            If CTOD(akql(mydd)).DayOfWeek = DayOfWeek.Sunday Or CTOD(akql(mydd)).DayOfWeek = DayOfWeek.Saturday Then
-                FpWeekS.Cells(mydd, 0).ForeColor = aksg
+            If CTOD(a주간일자(mydd)).DayOfWeek = DayOfWeek.Sunday Or CTOD(a주간일자(mydd)).DayOfWeek = DayOfWeek.Saturday Then
+                FpWeekS.Cells(mydd, 0).ForeColor = c공휴일글자
             End If
 
             ' Two holiday lists are matched on different substrings of the same date string. Both
             ' paint the row in holiday color.
-            i = aksa.al공휴일.IndexOf(SUBS(akql(mydd), 3, 10000000))
+            i = m일정.al공휴일.IndexOf(SUBS(a주간일자(mydd), 3, 10000000))
             If i > -1 Then
-                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " : " & aksa.al공휴일제목(i)
-                FpWeekS.Cells(mydd, 0).ForeColor = aksg
+                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " : " & m일정.al공휴일제목(i)
+                FpWeekS.Cells(mydd, 0).ForeColor = c공휴일글자
             End If
 
-            i = aksa.al공휴일2.IndexOf(SUBS(akql(mydd), 6, 5))
+            i = m일정.al공휴일2.IndexOf(SUBS(a주간일자(mydd), 6, 5))
             If i > -1 Then
-                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " : " & aksa.al공휴일제목2(i)
-                FpWeekS.Cells(mydd, 0).ForeColor = aksg
+                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " : " & m일정.al공휴일제목2(i)
+                FpWeekS.Cells(mydd, 0).ForeColor = c공휴일글자
             End If
 
             ' The list is rebuilt for dt1's year on every row, so grid days spilling into the
             ' neighboring year are matched against that year's list.
-            aksa.F평일과세_휴일회피처리(dt1.Value.Year)
-            i = aksa.al평일과세_휴일회피처리.IndexOf(SUBS(akql(mydd), 6, 5))
+            m일정.F평일과세_휴일회피처리(dt1.Value.Year)
+            i = m일정.al평일과세_휴일회피처리.IndexOf(SUBS(a주간일자(mydd), 6, 5))
             If i > -1 Then
                 ' These special days append with " ; " and keep the existing color, so they read
                 ' differently from holidays.
-                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " ; " & aksa.al평일제목(i)
+                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " ; " & m일정.al평일제목(i)
             End If
 
-            i = aksa.al평일불규칙.IndexOf(SUBS(akql(mydd), 3, 10000000))
+            i = m일정.al평일불규칙.IndexOf(SUBS(a주간일자(mydd), 3, 10000000))
             If i > -1 Then
-                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " ; " & aksa.al평일불규칙제목(i)
+                FpWeekS.Cells(mydd, 0).Text = FpWeekS.Cells(mydd, 0).Text & " ; " & m일정.al평일불규칙제목(i)
             End If
             ' The virtual-clock day is recolored last, so it overrides the weekday and holiday
             ' back colors set above.
-            If akql(mydd) = DTOC4(x가상시계, False) Then
-                FpWeekS.Cells(mydd, 0).BackColor = aksh
-                FpWeekS.Cells(mydd, 1).BackColor = aksi
+            If a주간일자(mydd) = DTOC4(x가상시계, False) Then
+                FpWeekS.Cells(mydd, 0).BackColor = c가상시계날짜
+                FpWeekS.Cells(mydd, 1).BackColor = c가상시계내용
             End If
         Next
     End Sub
@@ -234,7 +234,7 @@ Partial Public Class Schedule
     '달력화면에 기념일 표시
     Public Function F기념일표시() As Boolean
         ' Marks holidays, special days, the virtual-clock day and annual leave on the month sheet.
-        ' It reads akqk and appends to cell text, so dt1_ValueChanged must have refilled both
+        ' It reads a월간일자 and appends to cell text, so dt1_ValueChanged must have refilled both
         ' first.
         Dim i, j, k, l As Integer
 
@@ -266,43 +266,43 @@ Partial Public Class Schedule
             For j = 0 To 6
                 ' IndexOf returns the first match only, so a date listed twice shows just the
                 ' first title.
-                k = aksa.al공휴일.IndexOf(SUBS(akqk(i, j), 3, 10000000))
+                k = m일정.al공휴일.IndexOf(SUBS(a월간일자(i, j), 3, 10000000))
                 If k > -1 Then
-                    FpMonthS.Cells(i * 2, j).Text = FpMonthS.Cells(i * 2, j).Text & " : " & aksa.al공휴일제목(k)
+                    FpMonthS.Cells(i * 2, j).Text = FpMonthS.Cells(i * 2, j).Text & " : " & m일정.al공휴일제목(k)
                     FpMonthS.Cells(i * 2, j).ForeColor = color휴일
                 End If
             Next
         Next
 
         ' Rebuilt again inside the loop below, each time for dt1's year.
-        aksa.F평일과세_휴일회피처리(dt1.Value.Year)
+        m일정.F평일과세_휴일회피처리(dt1.Value.Year)
         For i = 0 To 5
             For j = 0 To 6
-                k = aksa.al공휴일2.IndexOf(SUBS(akqk(i, j), 6, 5))
+                k = m일정.al공휴일2.IndexOf(SUBS(a월간일자(i, j), 6, 5))
                 If k > -1 Then
-                    FpMonthS.Cells(i * 2, j).Text = FpMonthS.Cells(i * 2, j).Text & " : " & aksa.al공휴일제목2(k)
+                    FpMonthS.Cells(i * 2, j).Text = FpMonthS.Cells(i * 2, j).Text & " : " & m일정.al공휴일제목2(k)
                     FpMonthS.Cells(i * 2, j).ForeColor = color휴일
                 End If
 
-                aksa.F평일과세_휴일회피처리(dt1.Value.Year)
-                k = aksa.al평일과세_휴일회피처리.IndexOf(SUBS(akqk(i, j), 6, 5))
+                m일정.F평일과세_휴일회피처리(dt1.Value.Year)
+                k = m일정.al평일과세_휴일회피처리.IndexOf(SUBS(a월간일자(i, j), 6, 5))
                 If k > -1 Then
                     FpMonthS.Cells(i * 2, j).Text = FpMonthS.Cells(i * 2, j).Text _
-                    & " : " & aksa.al평일제목(k)
+                    & " : " & m일정.al평일제목(k)
                 End If
 
-                k = aksa.al평일불규칙.IndexOf(SUBS(akqk(i, j), 3, 10000000))
+                k = m일정.al평일불규칙.IndexOf(SUBS(a월간일자(i, j), 3, 10000000))
                 If k > -1 Then
                     FpMonthS.Cells(i * 2, j).Text = FpMonthS.Cells(i * 2, j).Text _
-                    & " : " & aksa.al평일불규칙제목(k)
+                    & " : " & m일정.al평일불규칙제목(k)
                 End If
 
                 '가상시계
-                If akqk(i, j) = DTOC4(x가상시계, False) Then
+                If a월간일자(i, j) = DTOC4(x가상시계, False) Then
                     ' Only the virtual-clock cell's date row gets a new back color. Every other
                     ' cell's contents row goes back to white, clearing any earlier highlight.
-                    FpMonthS.Cells(i * 2, j).BackColor = aksh
-                    FpMonthS.Cells(i * 2 + 1, j).BackColor = aksi
+                    FpMonthS.Cells(i * 2, j).BackColor = c가상시계날짜
+                    FpMonthS.Cells(i * 2 + 1, j).BackColor = c가상시계내용
                 Else
                     FpMonthS.Cells(i * 2 + 1, j).BackColor = Color.White
                 End If
@@ -317,17 +317,17 @@ Partial Public Class Schedule
             Dim iConnection0 As OleDbConnection = New OleDbConnection(ConnStr)
             ' Only leave rows that have an actual assignee are read, newest start date first.
             Dim iCommand0 As New OleDbDataAdapter("SELECT * FROM 스케쥴 WHERE 사람ID = '연차' AND (g실제담당자 <>'')  ORDER BY 시작날짜 DESC", iConnection0)
-            aksk = New DataTable : iCommand0.Fill(aksk)
+            dt연차 = New DataTable : iCommand0.Fill(dt연차)
 
             Dim iAry0() As String, iAry() As String
             Dim dt연차일 As DateTime
             Dim ary연차내용 As New ArrayList, ary연차일 As New ArrayList
 
             '## 분리 및 읽어주기
-            For i = 0 To aksk.DefaultView.Count - 1
+            For i = 0 To dt연차.DefaultView.Count - 1
                 ' One 내용 value holds several leave entries separated by ☆. Parts of 20 characters
                 ' or fewer are dropped as not being full entries.
-                iAry0 = drSPLIT(CStr(aksk.DefaultView(i)("내용")), "☆", 0, 1000)
+                iAry0 = drSPLIT(CStr(dt연차.DefaultView(i)("내용")), "☆", 0, 1000)
                 For j = 0 To iAry0.Length - 1
                     If iAry0(j).Length > 20 Then
                         ary연차내용.Add(iAry0(j))
@@ -362,7 +362,7 @@ Partial Public Class Schedule
             For i = 0 To 5
                 For j = 0 To 6
                     ' ary연차일 has no duplicates, so overlapping leave marks a day only once.
-                    l = ary연차일.IndexOf(akqk(i, j))
+                    l = ary연차일.IndexOf(a월간일자(i, j))
                     If l > -1 Then
                         Dim cellText As String = FpMonthS.Cells(i * 2, j).Text
 
@@ -428,12 +428,12 @@ Partial Public Class Schedule
         ' item index, not a sheet column.
         mysr = FpDayS.ActiveRowIndex : mysc = CType(e.EditingControl, FarPoint.Win.FpCombo).SelectedIndex
 
-        ' Writes the matching akrk label into the category column, whichever column holds the
+        ' Writes the matching a구분명 label into the category column, whichever column holds the
         ' combo.
-        FpDayS.Cells(mysr, akrb).Text = akrk(mysc)
-        FpDayS.Cells(mysr, akrf).Text = "수정"
+        FpDayS.Cells(mysr, col구분).Text = a구분명(mysc)
+        FpDayS.Cells(mysr, col저장).Text = "수정"
         ' Unlike a memo edit, a combo change repaints its row at once.
-        akqm = True
+        is값변경 = True
         F입력변화체크화면색칠(mysr)
     End Sub
 
@@ -441,9 +441,9 @@ Partial Public Class Schedule
         Dim mysr, mysc As Integer
         mysr = FpDayS.ActiveRowIndex : mysc = FpDayS.ActiveColumnIndex
         ' Only typing in the memo column counts as a change. Its repaint waits for EditModeOff.
-        If mysc = akrd Then
-            FpDayS.Cells(mysr, akrf).Text = "수정"
-            akqm = True
+        If mysc = col메모 Then
+            FpDayS.Cells(mysr, col저장).Text = "수정"
+            is값변경 = True
         End If
     End Sub
 
@@ -451,11 +451,11 @@ Partial Public Class Schedule
         Dim mysr, mysc As Integer
         mysr = FpDayS.ActiveRowIndex : mysc = FpDayS.ActiveColumnIndex
 
-        akqs = mysc
-        ' Button clicks in other columns still update akqs but leave the row unmarked.
+        n편집열 = mysc
+        ' Button clicks in other columns still update n편집열 but leave the row unmarked.
         If mysc = akqw Or mysc = akqx Or mysc = akqy Then
-            FpDayS.Cells(mysr, akrf).Text = "수정"
-            akqm = True
+            FpDayS.Cells(mysr, col저장).Text = "수정"
+            is값변경 = True
             F입력변화체크화면색칠(mysr)
         End If
     End Sub
@@ -463,12 +463,12 @@ Partial Public Class Schedule
     Private Sub FpDay_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles FpDay.EnterCell
         ' Forcing edit mode on every cell entry raises EditModeOn, which reads the column just
         ' stored here.
-        akqs = e.Column
+        n편집열 = e.Column
         Me.FpDay.EditMode = True
     End Sub
 
     Private Sub FpDay_EditModeOn(ByVal sender As Object, ByVal e As System.EventArgs) Handles FpDay.EditModeOn
-        If akqs = akrd Then
+        If n편집열 = col메모 Then
             ' The cast assumes the memo column edits through a general cell type.
             Dim mye As FarPoint.Win.Spread.CellType.GeneralEditor = CType(FpDay.EditingControl, FarPoint.Win.Spread.CellType.GeneralEditor)
             mye.BackColor = Color.GreenYellow

@@ -3,7 +3,7 @@ Partial Public Class Schedule
     ''' <summary>
     ''' Day-grid column indexes: hour and minute, holiday shift, repeat cycle, memo, alarm, author, time.
     ''' </summary>
-    Private akqu, akqv, akqz, akra, akrc, akre, akrg, akrh As Integer
+    Private col시, col분, col휴일넘김, col반복주기, akrc, akre, akrg, akrh As Integer
     ''' <summary>
     ''' Repeat-grid column indexes.
     ''' </summary>
@@ -11,17 +11,17 @@ Partial Public Class Schedule
     ''' <summary>
     ''' Width given to every line TextToRtf writes into a month or week cell.
     ''' </summary>
-    Private akqj As Integer
+    Private n줄폭 As Integer
     ''' <summary>
-    ''' Kind characters (second character of REE2), aligned with akrk's labels and akrl's RGB triples.
+    ''' Kind characters (second character of REE2), aligned with a구분명's labels and akrl's RGB triples.
     ''' </summary>
     Private akrj() As String
     Private akrl(,) As Integer
     ''' <summary>
-    ''' Set by TextToRtf when a cell needs rich text: akrx is then used, akrv otherwise.
+    ''' Set by TextToRtf when a cell needs rich text: ty리치텍스트 is then used, ty텍스트 otherwise.
     ''' </summary>
-    Private akrz As Boolean
-    Private akrx As New FarPoint.Win.Spread.CellType.RichTextCellType
-    Private akrv As New FarPoint.Win.Spread.CellType.TextCellType
+    Private is리치텍스트 As Boolean
+    Private ty리치텍스트 As New FarPoint.Win.Spread.CellType.RichTextCellType
+    Private ty텍스트 As New FarPoint.Win.Spread.CellType.TextCellType
 
 End Class

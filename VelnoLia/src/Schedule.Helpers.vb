@@ -22,14 +22,14 @@ Partial Public Class Schedule
     End Sub
 
     ''' <summary>
-    ''' Rows of the day grid whose save-state cell (akrf) holds a mark are shown in the info colour;
+    ''' Rows of the day grid whose save-state cell (col저장) holds a mark are shown in the info colour;
     ''' nRow -1 repaints every row.
     ''' </summary>
     Private Sub F입력변화체크화면색칠(ByVal nRow As Integer)
         Dim r1 As Integer = nRow, r2 As Integer = nRow
         If nRow < 0 Then r1 = 0 : r2 = FpDayS.RowCount - 1
         For r As Integer = r1 To r2
-            If FpDayS.Cells(r, akrf).Text.Trim <> "" Then
+            If FpDayS.Cells(r, col저장).Text.Trim <> "" Then
                 FpDayS.Rows(r).BackColor = SystemColors.Info
             Else
                 FpDayS.Rows(r).BackColor = Color.Empty
@@ -40,7 +40,7 @@ Partial Public Class Schedule
     ''' <summary>
     ''' Height for a week row: one text line per entry of tArr1 (and per line break inside it).
     ''' </summary>
-    Private Function akul(ByVal tArr1 As ArrayList, ByVal tArr3 As ArrayList) As Integer
+    Private Function F주간행높이(ByVal tArr1 As ArrayList, ByVal tArr3 As ArrayList) As Integer
         Dim n줄 As Integer = 0
         For Each s As Object In tArr1
             n줄 += CStr(s).Split(New String() {vbCrLf}, StringSplitOptions.None).Length

@@ -7,7 +7,7 @@ Partial Public Class Schedule
     ''' Rebuilds four grids in a fixed order: the day grid for dt1.Value, then the recurring grid,
     ''' then the month grid, then the week grid. All of them read from one OleDb connection, which
     ''' is handed to F기간내역취득 before the first query. The day grid uses only dt1.Value. The month and
-    ''' week grids take their dates from akqk (six rows by seven columns) and akql (one date per
+    ''' week grids take their dates from a월간일자 (six rows by seven columns) and a주간일자 (one date per
     ''' FpWeekS row, whose first and last entries bound the task queries), and their extra entries
     ''' from the rows already held in DTA, DTA2 and DTA3. The locals dtSchedule and dtSchedule반복
     ''' are refilled with different tables as the method moves on, so each step must run after the
@@ -100,7 +100,7 @@ Partial Public Class Schedule
 
         ' Runs before the sort, so whatever the merge leaves in dtSchedule for dt1.Value is sorted
         ' and listed with the rest.
-        aksa.F반복일정머지(dtSchedule, dtSchedule반복, dt1.Value, False, True)
+        m일정.F반복일정머지(dtSchedule, dtSchedule반복, dt1.Value, False, True)
 
         ' The loop reads DefaultView by index, so this sort sets the grid order: REE6, then REE7,
         ' then REE6S.
@@ -123,25 +123,25 @@ Partial Public Class Schedule
             ' Hour '00' is an all-day entry: the hour cell spans both time columns and shows the
             ' literal text instead of a time.
             If Ghour = "00" Then
-                FpDayS.Cells(i, akqu).ColumnSpan = 2
-                FpDayS.Cells(i, akqu, i, akqv).ForeColor = Color.Black
-                FpDayS.Cells(i, akqu).Text = "하루종일"
+                FpDayS.Cells(i, col시).ColumnSpan = 2
+                FpDayS.Cells(i, col시, i, col분).ForeColor = Color.Black
+                FpDayS.Cells(i, col시).Text = "하루종일"
             Else
-                FpDayS.Cells(i, akqu).ColumnSpan = 1
+                FpDayS.Cells(i, col시).ColumnSpan = 1
 
                 bstr = drVAL(Ghour, True)
 
                 ' Hours 9 to 17 are drawn blue and every other hour black.
                 If bstr >= 9 And bstr < 18 Then
-                    FpDayS.Cells(i, akqu, i, akqv).ForeColor = Color.Blue
+                    FpDayS.Cells(i, col시, i, col분).ForeColor = Color.Blue
                 Else
-                    FpDayS.Cells(i, akqu, i, akqv).ForeColor = Color.Black
+                    FpDayS.Cells(i, col시, i, col분).ForeColor = Color.Black
                 End If
 
                 ' Shows a 12-hour value: 15 becomes 3, while 12 stays 12 because only 13 and above
                 ' are reduced.
-                FpDayS.Cells(i, akqu).Text = IntIF(bstr >= 13, CInt(bstr - 12), CInt(bstr))
-                FpDayS.Cells(i, akqv).Text = SUBS(Gtime, 4, 2)
+                FpDayS.Cells(i, col시).Text = IntIF(bstr >= 13, CInt(bstr - 12), CInt(bstr))
+                FpDayS.Cells(i, col분).Text = SUBS(Gtime, 4, 2)
             End If
 
             If crow("WRE3") = 1 Then
@@ -166,43 +166,43 @@ Partial Public Class Schedule
             ' Character 33 of REE10 is used as an index into cb휴일넘김's items, so it must fall
             ' within that list's item count; drSTR's result is appended after the item text.
             Rbuf = drVAL(SUBS(crow("REE10"), 33, 1), True)
-            FpDayS.Cells(i, akqz).Text = cb휴일넘김.Items(Rbuf) & drSTR(Rbuf, 5)
+            FpDayS.Cells(i, col휴일넘김).Text = cb휴일넘김.Items(Rbuf) & drSTR(Rbuf, 5)
 
             ' REE11 wins over REE12: a row with both flags set gets config.color휴일, not silver.
             If crow("REE11") = 1 Then
-                FpDayS.Cells(i, akrd).ForeColor = config.color휴일
+                FpDayS.Cells(i, col메모).ForeColor = config.color휴일
             ElseIf crow("REE12") = 1 Then
-                FpDayS.Cells(i, akrd).ForeColor = Color.Silver
+                FpDayS.Cells(i, col메모).ForeColor = Color.Silver
             Else
-                FpDayS.Cells(i, akrd).ForeColor = Color.Black
+                FpDayS.Cells(i, col메모).ForeColor = Color.Black
             End If
 
             ' REE10S is used directly as an item index into cb반복주기, so every stored value must
             ' fall within that list.
-            FpDayS.Cells(i, akra).Text = cb반복주기.Items(crow("REE10S"))
+            FpDayS.Cells(i, col반복주기).Text = cb반복주기.Items(crow("REE10S"))
 
             ' The second character of REE2 is looked up in akrj. Its position picks the label in
-            ' akrk and the RGB triple in akrl, so these three arrays must stay aligned index for
+            ' a구분명 and the RGB triple in akrl, so these three arrays must stay aligned index for
             ' index.
             Nid = SUBS(crow("REE2"), 2, 1)
 
             ckid = Array.IndexOf(akrj, Nid)
 
-            FpDayS.Cells(i, akrb).ForeColor = Color.White
+            FpDayS.Cells(i, col구분).ForeColor = Color.White
 
-            ' An unknown character falls back to akrk's first label on a black background.
+            ' An unknown character falls back to a구분명's first label on a black background.
             If ckid = -1 Then
-                FpDayS.Cells(i, akrb).Text = akrk(0)
-                FpDayS.Cells(i, akrb).BackColor = Color.Black
+                FpDayS.Cells(i, col구분).Text = a구분명(0)
+                FpDayS.Cells(i, col구분).BackColor = Color.Black
             Else
-                FpDayS.Cells(i, akrb).Text = akrk(ckid)
+                FpDayS.Cells(i, col구분).Text = a구분명(ckid)
 
-                FpDayS.Cells(i, akrb).BackColor = Color.FromArgb(akrl(ckid, 0), akrl(ckid, 1), akrl(ckid, 2))
+                FpDayS.Cells(i, col구분).BackColor = Color.FromArgb(akrl(ckid, 0), akrl(ckid, 1), akrl(ckid, 2))
             End If
 
             FpDayS.Cells(i, akrc).Text = crow("REE9")
 
-            FpDayS.Cells(i, akrd).Text = crow("REE14")
+            FpDayS.Cells(i, col메모).Text = crow("REE14")
 
             FpDayS.Cells(i, akre).Text = SUBS(crow("REE15"), 12, 10000000)
             FpDayS.Cells(i, akrg).Text = SUBS(crow("MHIS1"), 3, 10000000)
@@ -368,9 +368,9 @@ Partial Public Class Schedule
             Fostr = Fostr & " AND WRE4 <> 1"
         End If
 
-        ' TODAY is compared as text with akql's first and last entries, so akql must be non-empty
+        ' TODAY is compared as text with a주간일자's first and last entries, so a주간일자 must be non-empty
         ' and those two strings must bound every date in it.
-        strsql = "SELECT * FROM " & MainUt.gs일감복사 & " WHERE (TODAY >= '" & akql(0) & "' AND TODAY <= '" & akql(akql.Length - 1) & "')" & Fostr & " AND WRE6 = 0" & " ORDER BY TRK3"
+        strsql = "SELECT * FROM " & MainUt.gs일감복사 & " WHERE (TODAY >= '" & a주간일자(0) & "' AND TODAY <= '" & a주간일자(a주간일자.Length - 1) & "')" & Fostr & " AND WRE6 = 0" & " ORDER BY TRK3"
         If config.XDB = "Access" Then
             strsql = STRT(strsql, " ", " % ")
         End If
@@ -399,12 +399,12 @@ Partial Public Class Schedule
             Dim crow As DataRow = dt반복일정.Rows(irow)
 
             ' For REE10S = 0, the first ten characters of REE10 go through MoonToSun once, and a
-            ' copy is added only if the result lies between akql's first and last dates.
+            ' copy is added only if the result lies between a주간일자's first and last dates.
             If crow("REE10S") = 0 Then
 
                 Mday = MoonToSun(drLEFT(crow("REE10"), 10))
 
-                If drLEFT(Mday, 10) >= akql(0) And drLEFT(Mday, 10) <= akql(akql.Length - 1) Then
+                If drLEFT(Mday, 10) >= a주간일자(0) And drLEFT(Mday, 10) <= a주간일자(a주간일자.Length - 1) Then
 
                     drow = dt일감.NewRow
 
@@ -426,7 +426,7 @@ Partial Public Class Schedule
 
             Else
                 ' Other rows keep characters 5 onward of REE10's first ten and try both the
-                ' previous and the current year of dt1. When akql's range reaches back into the
+                ' previous and the current year of dt1. When a주간일자's range reaches back into the
                 ' prior year, the prior-year try is the one that can land in range.
                 str10 = drLEFT(crow("REE10"), 10)
 
@@ -437,16 +437,16 @@ Partial Public Class Schedule
 
                     Ddate = CTOD(Mday)
 
-                    If drLEFT(Mday, 10) >= akql(0) And drLEFT(Mday, 10) <= akql(akql.Length - 1) Then
+                    If drLEFT(Mday, 10) >= a주간일자(0) And drLEFT(Mday, 10) <= a주간일자(a주간일자.Length - 1) Then
 
-                        ' A character 33 of '1' or '2' sends the date through aksa.F휴일넘김처리 with
+                        ' A character 33 of '1' or '2' sends the date through m일정.F휴일넘김처리 with
                         ' True or False. The range test above checks the date before this shift,
-                        ' so a shifted copy can carry a date outside akql's range.
+                        ' so a shifted copy can carry a date outside a주간일자's range.
                         If SUBS(crow("REE10"), 33, 1) = "1" Or SUBS(crow("REE10"), 33, 1) = "2" Then
                             If SUBS(crow("REE10"), 33, 1) = "1" Then
-                                Ddate = aksa.F휴일넘김처리(Ddate, True)
+                                Ddate = m일정.F휴일넘김처리(Ddate, True)
                             Else
-                                Ddate = aksa.F휴일넘김처리(Ddate, False)
+                                Ddate = m일정.F휴일넘김처리(Ddate, False)
                             End If
                         End If
 
@@ -473,10 +473,10 @@ Partial Public Class Schedule
         ' leave dt일감 as filled.
         dtSchedule = dt일감.Copy
 
-        ' Each akql date is merged on its own with the task table now in dtSchedule반복, using the
+        ' Each a주간일자 date is merged on its own with the task table now in dtSchedule반복, using the
         ' flags True and False, the reverse of the day grid's merge.
-        For irow = 0 To akql.Length - 1
-            aksa.F반복일정머지(dtSchedule, dtSchedule반복, CTOD(akql(irow)), True, False)
+        For irow = 0 To a주간일자.Length - 1
+            m일정.F반복일정머지(dtSchedule, dtSchedule반복, CTOD(a주간일자(irow)), True, False)
         Next irow
 
         Hday = ""
@@ -485,12 +485,12 @@ Partial Public Class Schedule
         tArr2 = New ArrayList
         tArr3 = New ArrayList
 
-        ' Six rows of seven cells; akqk gives each cell's date string, and that string drives
+        ' Six rows of seven cells; a월간일자 gives each cell's date string, and that string drives
         ' every filter inside the cell.
         For irow = 0 To 5
             For icol = 0 To 6
 
-                str10 = akqk(irow, icol)
+                str10 = a월간일자(irow, icol)
 
                 ' The filter and sort on the shared DefaultView are replaced for every cell,
                 ' dropping whatever the previous cell set.
@@ -512,7 +512,7 @@ Partial Public Class Schedule
 
                     tArr1.Add(Hday)
                     tArr2.Add("0") '구분
-                    tArr3.Add(akqj) 'cwidth
+                    tArr3.Add(n줄폭) 'cwidth
                 Else
                     Hday = ""
                 End If
@@ -549,7 +549,7 @@ Partial Public Class Schedule
 
                         tArr1.Add(str20)
 
-                        tArr3.Add(akqj) 'cwidth
+                        tArr3.Add(n줄폭) 'cwidth
 
                         crow = Nothing
                     Next ii
@@ -611,7 +611,7 @@ Partial Public Class Schedule
                         ' TRA, '[' and the amount formatted by TRG, all with code 8.
                         tArr1.Add(ArrData(ii) & ")" & TRA(CDec(ArrQty(ii)), config.xxPICEA, "N", -1, -1).Trim & "[" & TRG(CDec(ArrAmt(ii)), config.xxPICGUM, "N").Trim) '판매번호
                         tArr2.Add("8")
-                        tArr3.Add(akqj) 'cwidth
+                        tArr3.Add(n줄폭) 'cwidth
                     Next ii
 
                     '수금
@@ -659,7 +659,7 @@ Partial Public Class Schedule
                     For ii = 0 To ArrData.Count - 1
                         tArr1.Add(ArrData(ii) & ")" & TRA(CDec(ArrQty(ii)), config.xxPICEA, "N", -1, -1).Trim & "[" & TRG(CDec(ArrAmt(ii)), config.xxPICGUM, "N").Trim) '판매번호
                         tArr2.Add("8")
-                        tArr3.Add(akqj)
+                        tArr3.Add(n줄폭)
                     Next ii
 
                 End If
@@ -701,14 +701,14 @@ Partial Public Class Schedule
 
                 ' Only odd rows of FpMonthS are written: month row irow goes to grid row irow * 2
                 ' + 1, so month row 2 fills grid row 5.
-                FpMonthS.Cells((irow * 2) + 1, icol).Value = TextToRtf(tArr1, tArr2, tArr3, ck컬러표시.Checked, akrz)
+                FpMonthS.Cells((irow * 2) + 1, icol).Value = TextToRtf(tArr1, tArr2, tArr3, ck컬러표시.Checked, is리치텍스트)
 
-                ' The cell type depends on akrz as it stands after the TextToRtf call: akrx when
-                ' True, akrv otherwise.
-                If akrz Then
-                    FpMonthS.Cells((irow * 2) + 1, icol).CellType = akrx
+                ' The cell type depends on is리치텍스트 as it stands after the TextToRtf call: ty리치텍스트 when
+                ' True, ty텍스트 otherwise.
+                If is리치텍스트 Then
+                    FpMonthS.Cells((irow * 2) + 1, icol).CellType = ty리치텍스트
                 Else
-                    FpMonthS.Cells((irow * 2) + 1, icol).CellType = akrv
+                    FpMonthS.Cells((irow * 2) + 1, icol).CellType = ty텍스트
                 End If
 
                 ' The cell whose date equals dt1 in DTOC4 form becomes active.
@@ -724,11 +724,11 @@ Partial Public Class Schedule
 
         Group_s = ""
 
-        ' Builds one FpWeekS row per akql date with the same steps as a month cell, except that no
+        ' Builds one FpWeekS row per a주간일자 date with the same steps as a month cell, except that no
         ' SunToMoon line is added.
-        For irow = 0 To akql.Length - 1
+        For irow = 0 To a주간일자.Length - 1
 
-            str10 = akql(irow)
+            str10 = a주간일자(irow)
 
             dtSchedule.DefaultView.RowFilter = "REE1 = '" & str10 & "'"
 
@@ -772,7 +772,7 @@ Partial Public Class Schedule
 
                     tArr1.Add(str50)
 
-                    tArr3.Add(akqj)
+                    tArr3.Add(n줄폭)
                     nn = nn + 1
 
                     crow = Nothing
@@ -828,7 +828,7 @@ Partial Public Class Schedule
                 For ii = 0 To ArrData2.Count - 1
                     tArr1.Add(ArrData2(ii) & ")" & TRA(CDec(ArrQty2(ii)), config.xxPICEA, "N", -1, -1).Trim & "[" & TRG(CDec(ArrAmt2(ii)), config.xxPICGUM, "N").Trim) '판매번호
                     tArr2.Add("8")
-                    tArr3.Add(akqj)
+                    tArr3.Add(n줄폭)
                 Next ii
 
                 '수금
@@ -874,7 +874,7 @@ Partial Public Class Schedule
                 For ii = 0 To ArrData2.Count - 1
                     tArr1.Add(ArrData2(ii) & ")" & TRA(CDec(ArrQty2(ii)), config.xxPICEA, "N", -1, -1).Trim & "[" & TRG(CDec(ArrAmt2(ii)), config.xxPICGUM, "N").Trim) '판매번호
                     tArr2.Add("8")
-                    tArr3.Add(akqj)
+                    tArr3.Add(n줄폭)
                 Next ii
 
             End If
@@ -915,25 +915,25 @@ Partial Public Class Schedule
                 crow = Nothing
             Next icol
 
-            FpWeekS.Cells(irow, 1).Value = TextToRtf(tArr1, tArr2, tArr3, ck컬러표시.Checked, akrz)
+            FpWeekS.Cells(irow, 1).Value = TextToRtf(tArr1, tArr2, tArr3, ck컬러표시.Checked, is리치텍스트)
 
-            If akrz = True Then
-                FpWeekS.Cells(irow, 1).CellType = akrx
+            If is리치텍스트 = True Then
+                FpWeekS.Cells(irow, 1).CellType = ty리치텍스트
             Else
-                FpWeekS.Cells(irow, 1).CellType = akrv
+                FpWeekS.Cells(irow, 1).CellType = ty텍스트
             End If
 
-            ' Row height comes from akul over the texts and cwidth values, with the same floor of
+            ' Row height comes from F주간행높이 over the texts and cwidth values, with the same floor of
             ' 30.
-            Hbuf = akul(tArr1, tArr3)
+            Hbuf = F주간행높이(tArr1, tArr3)
 
             FpWeekS.Rows(irow).Height = IntIF(Hbuf < 최소높이, 최소높이, Hbuf)
 
         Next irow
 
-        ' Findex is -1 when dt1 is not among akql's dates, and in that case the week selection and
+        ' Findex is -1 when dt1 is not among a주간일자's dates, and in that case the week selection and
         ' scroll position stay unchanged.
-        Findex = Array.IndexOf(akql, DTOC4(dt1.Value, False))
+        Findex = Array.IndexOf(a주간일자, DTOC4(dt1.Value, False))
 
         If Findex > -1 Then
             FpWeekS.SetActiveCell(Findex, 1)
@@ -945,7 +945,7 @@ Partial Public Class Schedule
         End If
 
         ' Alarms are read for config.x가상시계 only after every grid has been filled.
-        config.x일정관리 = aksa.F실시간알람읽기(config.x가상시계)
+        config.x일정관리 = m일정.F실시간알람읽기(config.x가상시계)
 
         config.xis일정변경 = True
 
