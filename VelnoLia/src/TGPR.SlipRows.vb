@@ -97,7 +97,7 @@ Partial Public Class TGPR
         FpsDB.RowCount = FpsDB.RowCount + 1
         row = FpsDB.RowCount - 1
         ' 번호 gets the built row number, while 비고 gets only the plain sequence value.
-        FpsDB.Cells(row, mFpUtil.pos("번호", True, True)).Text = anrk(nSeq, lngTag, lngCust, lngJi, lngSa)
+        FpsDB.Cells(row, mFpUtil.pos("번호", True, True)).Text = F머리줄만들기(nSeq, lngTag, lngCust, lngJi, lngSa)
         FpsDB.Cells(row, mFpUtil.pos("비고", True, True)).Text = CStr(nSeq)
 
         ' For these tags the memo fields come only from lngJi; if lngJi is zero or less, the row

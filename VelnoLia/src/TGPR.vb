@@ -95,15 +95,15 @@ Partial Public Class TGPR
     Public RSUMEXEA As Decimal, p거래처공급률, p거래처판매율 As Decimal
     ''' <summary>
     ''' Both arrays are filled only by FORM_거래명세표_판매_DEFINE: anqv (TGPR1) holds the item columns and
-    ''' anqw holds the date/signature entries.
+    ''' a날짜서명항목 holds the date/signature entries.
     ''' </summary>
-    Dim anqw(,) As Object
+    Dim a날짜서명항목(,) As Object
     Dim anqx As String = ""
     Dim anqz As Boolean = False
     Dim anra As String = "", anrc As String = "", anrd As Boolean = True
     ''' <summary>
     ''' Builds the field helper over FpDB, registers the named fields and the numbered line fields,
-    ''' and then rebuilds anqv from the item-column layout and anqw from the date/signature
+    ''' and then rebuilds anqv from the item-column layout and a날짜서명항목 from the date/signature
     ''' layout, both read from the configuration with built-in defaults. A fresh fp유틸 replaces
     ''' anrb on every call, so earlier field definitions are never reused.
     ''' </summary>
@@ -163,7 +163,7 @@ Partial Public Class TGPR
 
             iCNT = Val(util.SUBS(sData, 1, 2))
             ' If the check fails, the method returns before anqv is reset, so anqv and
-            ' anqw keep whatever they held before.
+            ' a날짜서명항목 keep whatever they held before.
             If FreeFormUtil.CHK_FORM(iCNT, fixArr.GetUpperBound(0), sData, "") = False Then Exit Sub
             Dim al As String
 
@@ -204,11 +204,11 @@ Partial Public Class TGPR
 
             ' Date/signature rows keep only the fixArr column 1 value and the width. No title is
             ' attached.
-            anqw = New String(-1, -1) {}
+            a날짜서명항목 = New String(-1, -1) {}
             For I = 1 To iCNT
                 Dim al_col As Integer = Val(util.SUBS(sData, (4 * I) - 1, 2))
                 Dim al_w As Integer = Val(util.SUBS(sData, (4 * I) + 1, 2))
-                util.arrObjADD(anqw, {fixArr(al_col, 1),
+                util.arrObjADD(a날짜서명항목, {fixArr(al_col, 1),
                                          al_w})
             Next
         End With

@@ -7,13 +7,13 @@ Partial Public Class TGPR
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds one header line from the date, the layout rows in anqw, a customer code chosen from
-    ''' aKind, and aSawon, and returns it. In each row of anqw, column 0 is compared with keys and
+    ''' Builds one header line from the date, the layout rows in a날짜서명항목, a customer code chosen from
+    ''' aKind, and aSawon, and returns it. In each row of a날짜서명항목, column 0 is compared with keys and
     ''' column 1 goes through CInt. That number is the width passed to util.prtASPACE or the count
     ''' passed to util.REPL, so a column 1 that is not numeric throws. As side effects the function
     ''' also sets anra and writes util.cfg settings.
     ''' </summary>
-    Private Function anrk(ByVal aNo As Integer, _
+    Private Function F머리줄만들기(ByVal aNo As Integer, _
                        ByVal aKind As Integer, _
                        ByVal aGurae As Integer, _
                        ByVal aGurae2 As Integer, _
@@ -67,10 +67,10 @@ Partial Public Class TGPR
         End Select
 
         ' bat포함 becomes True as soon as util.drAT returns more than zero for some row's column 0.
-        ' It stays False, its default, when anqw is empty or no row gives a positive result. The
+        ' It stays False, its default, when a날짜서명항목 is empty or no row gives a positive result. The
         ' loop stops at the first match.
-        For i = 0 To anqw.GetUpperBound(0)
-            If util.drAT(StrRes.Text(3328478), CStr(anqw(i, 0)), False) > 0 Then
+        For i = 0 To a날짜서명항목.GetUpperBound(0)
+            If util.drAT(StrRes.Text(3328478), CStr(a날짜서명항목(i, 0)), False) > 0 Then
                 bat포함 = True
                 Exit For
             End If
@@ -109,23 +109,23 @@ Partial Public Class TGPR
             End If
         End If
 
-        ' Columns are appended in the order of the rows of anqw, so row order is print order. Each
+        ' Columns are appended in the order of the rows of a날짜서명항목, so row order is print order. Each
         ' key is compared as a whole string, and the first matching Case wins. A row whose key
         ' matches no Case adds nothing.
-        For i = 0 To anqw.GetUpperBound(0)
-            Select Case anqw(i, 0).ToString()
+        For i = 0 To a날짜서명항목.GetUpperBound(0)
+            Select Case a날짜서명항목(i, 0).ToString()
                 ' Keys built with config.SaName are evaluated each time the Select reaches them,
                 ' so these column keys follow whatever config.SaName returns.
                 Case config.SaName(StrRes.Text(3328550))
-                    ls출력 &= util.prtASPACE(lb사원, CInt(anqw(i, 1)), StrRes.Text(3328558))
+                    ls출력 &= util.prtASPACE(lb사원, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328558))
                 Case StrRes.Text(3328564)
                     ' Besides being printed, the padded p대표비고1 is trimmed and stored in anra. anra
                     ' therefore ends up holding the value from the last such row in the layout,
                     ' and it is left unchanged when the layout has no such row.
-                    ls출력 = ls출력 & StrRes.Text(3328578) & util.prtASPACE(p대표비고1, CInt(anqw(i, 1)), StrRes.Text(3328584))
-                    anra = util.prtASPACE(p대표비고1, CInt(anqw(i, 1)), StrRes.Text(3328590)).Trim()
+                    ls출력 = ls출력 & StrRes.Text(3328578) & util.prtASPACE(p대표비고1, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328584))
+                    anra = util.prtASPACE(p대표비고1, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328590)).Trim()
                 Case StrRes.Text(3328596)
-                    ls출력 = ls출력 & StrRes.Text(3328610) & util.prtASPACE(p대표비고2, CInt(anqw(i, 1)), StrRes.Text(3328616))
+                    ls출력 = ls출력 & StrRes.Text(3328610) & util.prtASPACE(p대표비고2, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328616))
                 Case StrRes.Text(3328622)
                     ' This column rebuilds ls날짜 from config.cfgFPGDATE alone and ignores
                     ' config.cfgDISP_DATE. A layout can therefore show a date here even when
@@ -140,127 +140,127 @@ Partial Public Class TGPR
                         Case Else
                             ls날짜 = ls날짜 & util.STRZERO(ld출력.Month, 2) & StrRes.Text(3328680) & util.STRZERO(ld출력.Day, 2) & StrRes.Text(3328686) & util.YOIL(ld출력, False) & StrRes.Text(3328692)
                     End Select
-                    ls출력 = ls출력 & StrRes.Text(3328698) & util.prtASPACE(ls날짜, CInt(anqw(i, 1)), StrRes.Text(3328704))
+                    ls출력 = ls출력 & StrRes.Text(3328698) & util.prtASPACE(ls날짜, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328704))
                 Case StrRes.Text(3328710)
-                    ls출력 = ls출력 & StrRes.Text(3328722) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3328728), "", "", False, 0), CInt(anqw(i, 1)), StrRes.Text(3328736))
+                    ls출력 = ls출력 & StrRes.Text(3328722) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3328728), "", "", False, 0), CInt(a날짜서명항목(i, 1)), StrRes.Text(3328736))
                 Case StrRes.Text(3328742)
-                    ls출력 = ls출력 & StrRes.Text(3328756) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3328762), "", "", False, 0), CInt(anqw(i, 1)), StrRes.Text(3328772))
+                    ls출력 = ls출력 & StrRes.Text(3328756) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3328762), "", "", False, 0), CInt(a날짜서명항목(i, 1)), StrRes.Text(3328772))
                 Case StrRes.Text(3328778)
-                    ls출력 = ls출력 & StrRes.Text(3328792) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3328798), "", "", False, 0), CInt(anqw(i, 1)), StrRes.Text(3328808))
+                    ls출력 = ls출력 & StrRes.Text(3328792) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3328798), "", "", False, 0), CInt(a날짜서명항목(i, 1)), StrRes.Text(3328808))
                 Case StrRes.Text(3328814)
                     ' Each customer column reads its own key from DBUtil.GuraeRead using
                     ' svAttCode. With a code of zero or less, an empty value is padded instead, so
                     ' the column still takes its width and later columns stay aligned.
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3328826) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328832), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3328846))
+                        ls출력 = ls출력 & StrRes.Text(3328826) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328832), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3328846))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3328852) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3328858))
+                        ls출력 = ls출력 & StrRes.Text(3328852) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3328858))
                     End If
                 Case StrRes.Text(3328864)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3328872) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328878), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3328888))
+                        ls출력 = ls출력 & StrRes.Text(3328872) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328878), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3328888))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3328894) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3328900))
+                        ls출력 = ls출력 & StrRes.Text(3328894) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3328900))
                     End If
                 Case StrRes.Text(3328906)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3328916) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328922), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3328934))
+                        ls출력 = ls출력 & StrRes.Text(3328916) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328922), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3328934))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3328940) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3328946))
+                        ls출력 = ls출력 & StrRes.Text(3328940) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3328946))
                     End If
                 Case StrRes.Text(3328952)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3328960) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328966), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3328976))
+                        ls출력 = ls출력 & StrRes.Text(3328960) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3328966), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3328976))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3328982) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3328988))
+                        ls출력 = ls출력 & StrRes.Text(3328982) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3328988))
                     End If
                 Case StrRes.Text(3328994)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3329002) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329008), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3329020))
+                        ls출력 = ls출력 & StrRes.Text(3329002) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329008), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329020))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3329026) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3329032))
+                        ls출력 = ls출력 & StrRes.Text(3329026) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3329032))
                     End If
                 Case StrRes.Text(3329038)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3329046) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329052), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3329066))
+                        ls출력 = ls출력 & StrRes.Text(3329046) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329052), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329066))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3329072) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3329078))
+                        ls출력 = ls출력 & StrRes.Text(3329072) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3329078))
                     End If
                 Case StrRes.Text(3329084)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3329092) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329098), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3329110))
+                        ls출력 = ls출력 & StrRes.Text(3329092) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329098), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329110))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3329116) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3329122))
+                        ls출력 = ls출력 & StrRes.Text(3329116) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3329122))
                     End If
                 ' These rows add no data. They only add filler from util.REPL, repeated by the
                 ' number in the row, to space out the following columns.
                 Case StrRes.Text(3329128)
-                    ls출력 &= util.REPL(StrRes.Text(3329142), CInt(anqw(i, 1)))
+                    ls출력 &= util.REPL(StrRes.Text(3329142), CInt(a날짜서명항목(i, 1)))
                 Case StrRes.Text(3329148)
-                    ls출력 &= util.REPL(StrRes.Text(3329166), CInt(anqw(i, 1)))
+                    ls출력 &= util.REPL(StrRes.Text(3329166), CInt(a날짜서명항목(i, 1)))
                 Case StrRes.Text(3329172)
-                    ls출력 &= util.REPL(StrRes.Text(3329190), CInt(anqw(i, 1)))
+                    ls출력 &= util.REPL(StrRes.Text(3329190), CInt(a날짜서명항목(i, 1)))
                 Case StrRes.Text(3329196)
-                    ls출력 &= util.REPL(StrRes.Text(3329214), CInt(anqw(i, 1)))
+                    ls출력 &= util.REPL(StrRes.Text(3329214), CInt(a날짜서명항목(i, 1)))
                 Case StrRes.Text(3329220)
-                    ls출력 &= util.REPL(StrRes.Text(3329238), CInt(anqw(i, 1)))
+                    ls출력 &= util.REPL(StrRes.Text(3329238), CInt(a날짜서명항목(i, 1)))
                 Case StrRes.Text(3329244)
                     ' These columns print fixed resource texts, each padded to the width in its
                     ' row.
-                    ls출력 = ls출력 & StrRes.Text(3329260) & util.prtASPACE(StrRes.Text(3329266), CInt(anqw(i, 1)), StrRes.Text(3329278))
+                    ls출력 = ls출력 & StrRes.Text(3329260) & util.prtASPACE(StrRes.Text(3329266), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329278))
                 Case StrRes.Text(3329284)
-                    ls출력 = ls출력 & StrRes.Text(3329300) & util.prtASPACE(StrRes.Text(3329306), CInt(anqw(i, 1)), StrRes.Text(3329318))
+                    ls출력 = ls출력 & StrRes.Text(3329300) & util.prtASPACE(StrRes.Text(3329306), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329318))
                 Case StrRes.Text(3329324)
-                    ls출력 = ls출력 & StrRes.Text(3329340) & util.prtASPACE(StrRes.Text(3329346), CInt(anqw(i, 1)), StrRes.Text(3329358))
+                    ls출력 = ls출력 & StrRes.Text(3329340) & util.prtASPACE(StrRes.Text(3329346), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329358))
                 Case StrRes.Text(3329364)
                     ' The joined number is built from mJunNo through util.drSTR with 4 and from
                     ' aNo through util.PSTR, with resource text around them. The next Case prints
                     ' the mJunNo part alone.
-                    ls출력 = ls출력 & StrRes.Text(3329386) & util.prtASPACE(util.drSTR(mJunNo, 4).Trim() & StrRes.Text(3329392) & util.PSTR(aNo) & StrRes.Text(3329398).Trim(), CInt(anqw(i, 1)), StrRes.Text(3329406))
+                    ls출력 = ls출력 & StrRes.Text(3329386) & util.prtASPACE(util.drSTR(mJunNo, 4).Trim() & StrRes.Text(3329392) & util.PSTR(aNo) & StrRes.Text(3329398).Trim(), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329406))
                 Case StrRes.Text(3329412)
-                    ls출력 = ls출력 & StrRes.Text(3329424) & util.prtASPACE(util.drSTR(mJunNo, 4), CInt(anqw(i, 1)), StrRes.Text(3329430))
+                    ls출력 = ls출력 & StrRes.Text(3329424) & util.prtASPACE(util.drSTR(mJunNo, 4), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329430))
                 Case StrRes.Text(3329436)
-                    ls출력 = ls출력 & StrRes.Text(3329454) & util.prtASPACE(StrRes.Text(3329460), CInt(anqw(i, 1)), StrRes.Text(3329474))
+                    ls출력 = ls출력 & StrRes.Text(3329454) & util.prtASPACE(StrRes.Text(3329460), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329474))
                 Case config.SaName(StrRes.Text(3329480)) & StrRes.Text(3329488)
-                    ls출력 = ls출력 & StrRes.Text(3329496) & util.prtASPACE(config.SaName(StrRes.Text(3329502)), CInt(anqw(i, 1)), StrRes.Text(3329510))
+                    ls출력 = ls출력 & StrRes.Text(3329496) & util.prtASPACE(config.SaName(StrRes.Text(3329502)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329510))
                 Case config.SaName(StrRes.Text(3329516)) & StrRes.Text(3329524)
                     ' Employee columns call DBUtil.SaRead only when aSawon is positive. Zero or
                     ' less pads an empty value, which keeps the width.
                     If aSawon > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3329532) & util.prtASPACE(CStr(DBUtil.SaRead(StrRes.Text(3329538), aSawon, False)), CInt(anqw(i, 1)), StrRes.Text(3329548))
+                        ls출력 = ls출력 & StrRes.Text(3329532) & util.prtASPACE(CStr(DBUtil.SaRead(StrRes.Text(3329538), aSawon, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329548))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3329554) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3329560))
+                        ls출력 = ls출력 & StrRes.Text(3329554) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3329560))
                     End If
                 Case config.SaName(StrRes.Text(3329566)) & StrRes.Text(3329574)
                     If aSawon > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3329584) & util.prtASPACE(CStr(DBUtil.SaRead(StrRes.Text(3329590), aSawon, False)), CInt(anqw(i, 1)), StrRes.Text(3329602))
+                        ls출력 = ls출력 & StrRes.Text(3329584) & util.prtASPACE(CStr(DBUtil.SaRead(StrRes.Text(3329590), aSawon, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329602))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3329608) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3329614))
+                        ls출력 = ls출력 & StrRes.Text(3329608) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3329614))
                     End If
                 ' The value comes from util.TIME each time the line is built, not from stored
                 ' data.
                 Case StrRes.Text(3329620)
-                    ls출력 = ls출력 & StrRes.Text(3329632) & util.prtASPACE(util.TIME(False, True), CInt(anqw(i, 1)), StrRes.Text(3329638))
+                    ls출력 = ls출력 & StrRes.Text(3329632) & util.prtASPACE(util.TIME(False, True), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329638))
                 ' Five keys share this arm, and all of them add the same filler.
                 Case StrRes.Text(3329644), StrRes.Text(3329660), StrRes.Text(3329676), StrRes.Text(3329692), StrRes.Text(3329708)
-                    ls출력 &= util.REPL(StrRes.Text(3329724), CInt(anqw(i, 1)))
+                    ls출력 &= util.REPL(StrRes.Text(3329724), CInt(a날짜서명항목(i, 1)))
                 Case StrRes.Text(3329730)
-                    ls출력 = ls출력 & StrRes.Text(3329742) & util.prtASPACE(config.cfgFPDO1, CInt(anqw(i, 1)), StrRes.Text(3329748))
+                    ls출력 = ls출력 & StrRes.Text(3329742) & util.prtASPACE(config.cfgFPDO1, CInt(a날짜서명항목(i, 1)), StrRes.Text(3329748))
                 Case StrRes.Text(3329754)
-                    ls출력 = ls출력 & StrRes.Text(3329766) & util.prtASPACE(config.cfgFPDO2, CInt(anqw(i, 1)), StrRes.Text(3329772))
+                    ls출력 = ls출력 & StrRes.Text(3329766) & util.prtASPACE(config.cfgFPDO2, CInt(a날짜서명항목(i, 1)), StrRes.Text(3329772))
                 Case StrRes.Text(3329778)
-                    ls출력 = ls출력 & StrRes.Text(3329790) & util.prtASPACE(config.cfgFPDO3, CInt(anqw(i, 1)), StrRes.Text(3329796))
+                    ls출력 = ls출력 & StrRes.Text(3329790) & util.prtASPACE(config.cfgFPDO3, CInt(a날짜서명항목(i, 1)), StrRes.Text(3329796))
                 Case StrRes.Text(3329802)
-                    ls출력 = ls출력 & StrRes.Text(3329814) & util.prtASPACE(config.cfgFPDO4, CInt(anqw(i, 1)), StrRes.Text(3329820))
+                    ls출력 = ls출력 & StrRes.Text(3329814) & util.prtASPACE(config.cfgFPDO4, CInt(a날짜서명항목(i, 1)), StrRes.Text(3329820))
                 Case StrRes.Text(3329826)
-                    ls출력 = ls출력 & StrRes.Text(3329838) & util.prtASPACE(config.cfgFPDO5, CInt(anqw(i, 1)), StrRes.Text(3329844))
+                    ls출력 = ls출력 & StrRes.Text(3329838) & util.prtASPACE(config.cfgFPDO5, CInt(a날짜서명항목(i, 1)), StrRes.Text(3329844))
                 Case StrRes.Text(3329850)
                     ' The ILUTIL.RECENT_DATE lookup runs only when MainUt.VIP유료(False) is true.
                     ' Otherwise a fixed resource text fills the column at the same width.
                     If MainUt.VIP유료(False) Then
-                        ls출력 = ls출력 & StrRes.Text(3329880) & util.prtASPACE(ILUTIL.RECENT_DATE(svAttCode, mDate, mJunNo), CInt(anqw(i, 1)), StrRes.Text(3329886))
+                        ls출력 = ls출력 & StrRes.Text(3329880) & util.prtASPACE(ILUTIL.RECENT_DATE(svAttCode, mDate, mJunNo), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329886))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3329892) & util.prtASPACE(StrRes.Text(3329898), CInt(anqw(i, 1)), StrRes.Text(3329910))
+                        ls출력 = ls출력 & StrRes.Text(3329892) & util.prtASPACE(StrRes.Text(3329898), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329910))
                     End If
                 Case StrRes.Text(3329916)
                     ' This uses the same kind set as at the top, but the lookup here uses aGurae
@@ -268,48 +268,48 @@ Partial Public Class TGPR
                     ' aGurae2. Every other kind prints config.svCOMPTEL.
                     dr05_TEMP = New Integer() {19, 22, 26}
                     If util.ASCAN(dr05_TEMP, aKind) > -1 Then
-                        ls출력 = ls출력 & StrRes.Text(3329928) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329934), aGurae, False, False)), CInt(anqw(i, 1)), StrRes.Text(3329944))
+                        ls출력 = ls출력 & StrRes.Text(3329928) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3329934), aGurae, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3329944))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3329950) & util.prtASPACE(config.svCOMPTEL, CInt(anqw(i, 1)), StrRes.Text(3329956))
+                        ls출력 = ls출력 & StrRes.Text(3329950) & util.prtASPACE(config.svCOMPTEL, CInt(a날짜서명항목(i, 1)), StrRes.Text(3329956))
                     End If
                 Case StrRes.Text(3329962)
-                    ls출력 = ls출력 & StrRes.Text(3329978) & util.prtASPACE(config.xID, CInt(anqw(i, 1)), StrRes.Text(3329984))
+                    ls출력 = ls출력 & StrRes.Text(3329978) & util.prtASPACE(config.xID, CInt(a날짜서명항목(i, 1)), StrRes.Text(3329984))
                 Case StrRes.Text(3329990)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3330000) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3330006), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3330018))
+                        ls출력 = ls출력 & StrRes.Text(3330000) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3330006), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3330018))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3330024) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3330030))
+                        ls출력 = ls출력 & StrRes.Text(3330024) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3330030))
                     End If
                 Case StrRes.Text(3330036)
-                    ls출력 = ls출력 & StrRes.Text(3330048) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3330054), "", "", False, 0), CInt(anqw(i, 1)), StrRes.Text(3330062))
+                    ls출력 = ls출력 & StrRes.Text(3330048) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3330054), "", "", False, 0), CInt(a날짜서명항목(i, 1)), StrRes.Text(3330062))
                 ' The code itself is printed through util.PSTR, so for kinds 19, 22 and 26 this
                 ' column shows aGurae2.
                 Case StrRes.Text(3330068)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3330086) & util.prtASPACE(util.PSTR(svAttCode), CInt(anqw(i, 1)), StrRes.Text(3330092))
+                        ls출력 = ls출력 & StrRes.Text(3330086) & util.prtASPACE(util.PSTR(svAttCode), CInt(a날짜서명항목(i, 1)), StrRes.Text(3330092))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3330098) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3330104))
+                        ls출력 = ls출력 & StrRes.Text(3330098) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3330104))
                     End If
                 Case StrRes.Text(3330110)
-                    ls출력 = ls출력 & StrRes.Text(3330122) & util.prtASPACE(p주문번호, CInt(anqw(i, 1)), StrRes.Text(3330128))
+                    ls출력 = ls출력 & StrRes.Text(3330122) & util.prtASPACE(p주문번호, CInt(a날짜서명항목(i, 1)), StrRes.Text(3330128))
                 Case StrRes.Text(3330134)
                     If svAttCode > 0 Then
-                        ls출력 = ls출력 & StrRes.Text(3330144) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3330150), svAttCode, False, False)), CInt(anqw(i, 1)), StrRes.Text(3330164))
+                        ls출력 = ls출력 & StrRes.Text(3330144) & util.prtASPACE(CStr(DBUtil.GuraeRead(StrRes.Text(3330150), svAttCode, False, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3330164))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3330170) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3330176))
+                        ls출력 = ls출력 & StrRes.Text(3330170) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3330176))
                     End If
                 Case config.SaName(StrRes.Text(3330182)) & StrRes.Text(3330190)
                     ' This employee column also needs MainUt.F특수업종(5) to be true. Because of
                     ' AndAlso, that call is made only when aSawon is positive.
                     If aSawon > 0 AndAlso MainUt.F특수업종(5) Then
-                        ls출력 = ls출력 & StrRes.Text(3330210) & util.prtASPACE(CStr(DBUtil.SaRead(StrRes.Text(3330216), aSawon, False)), CInt(anqw(i, 1)), StrRes.Text(3330228))
+                        ls출력 = ls출력 & StrRes.Text(3330210) & util.prtASPACE(CStr(DBUtil.SaRead(StrRes.Text(3330216), aSawon, False)), CInt(a날짜서명항목(i, 1)), StrRes.Text(3330228))
                     Else
-                        ls출력 = ls출력 & StrRes.Text(3330234) & util.prtASPACE("", CInt(anqw(i, 1)), StrRes.Text(3330240))
+                        ls출력 = ls출력 & StrRes.Text(3330234) & util.prtASPACE("", CInt(a날짜서명항목(i, 1)), StrRes.Text(3330240))
                     End If
                 Case StrRes.Text(3330246)
-                    ls출력 = ls출력 & StrRes.Text(3330262) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3330268), "", "", False, 0), CInt(anqw(i, 1)), StrRes.Text(3330290))
+                    ls출력 = ls출력 & StrRes.Text(3330262) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3330268), "", "", False, 0), CInt(a날짜서명항목(i, 1)), StrRes.Text(3330290))
                 Case StrRes.Text(3330296)
-                    ls출력 = ls출력 & StrRes.Text(3330314) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3330320), "", "", False, 0), CInt(anqw(i, 1)), StrRes.Text(3330344))
+                    ls출력 = ls출력 & StrRes.Text(3330314) & util.prtASPACE(VatUtil.sv공급자대체(StrRes.Text(3330320), "", "", False, 0), CInt(a날짜서명항목(i, 1)), StrRes.Text(3330344))
                 ' An unknown key appends an empty string, so ls출력 does not change.
                 Case Else
                     ls출력 &= ""

@@ -22,7 +22,7 @@ Partial Public Class TGPR
 	Private anrb As fp유틸
 	
 	''' <summary>
-	''' b is set to 1 on entry and then passed on to anrk; a is used only for the GuraeReadFast
+	''' b is set to 1 on entry and then passed on to F머리줄만들기; a is used only for the GuraeReadFast
 	''' lookups.
 	''' </summary>
 	Private Sub anrj(ByVal a As System.Data.OleDb.OleDbConnection, ByRef b As Integer)
@@ -88,8 +88,8 @@ Partial Public Class TGPR
             FpsDB.Cells(rowno, anrb.pos("계", True, True)).Text = lb입금액값
             FpsDB.Cells(rowno, anrb.pos("전", True, True)).Text = lb전잔액값
             FpsDB.Cells(rowno, anrb.pos("잔", True, True)).Text = lb잔액값
-            ' ni is never assigned, so anrk receives 0 for it.
-            FpsDB.Cells(rowno, anrb.pos("금", True, True)).Text = anrk(b, es, nQty, jj, ni)
+            ' ni is never assigned, so F머리줄만들기 receives 0 for it.
+            FpsDB.Cells(rowno, anrb.pos("금", True, True)).Text = F머리줄만들기(b, es, nQty, jj, ni)
             FpsDB.Cells(rowno, anrb.pos("액", True, True)).Text = util.STRT(FpsDB.Cells(rowno, anrb.pos("액", True, True)).Text, "", "계정" & util.PSTR(1))
 			
 			' hFlag is true when any anqv row gives util.drAT a positive result, and only then is
