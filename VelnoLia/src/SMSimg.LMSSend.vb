@@ -4,14 +4,14 @@ Imports System.Data.OleDb
 Partial Public Class SMSimg
     Inherits System.Windows.Forms.Form
 
-    Dim amoq As String
+    Dim m로그온사번 As String
     ''' <summary>
-    ''' Sheet columns are never addressed by fixed index here; amos.pos resolves each column by its
+    ''' Sheet columns are never addressed by fixed index here; mLMSFp유틸.pos resolves each column by its
     ''' header name, so renaming a header breaks every lookup that uses it.
     ''' </summary>
-    Dim amos As fp유틸
-    Dim amow As Boolean
-    Dim ampo As Integer
+    Dim mLMSFp유틸 As fp유틸
+    Dim is헤더클릭 As Boolean
+    Dim nLMS선택 As Integer
 
     ''' <summary>
     ''' Queues one message row into MSGTRAN20 on LMSConn and returns the smallest pending ID greater
@@ -55,7 +55,7 @@ Partial Public Class SMSimg
         lcmd.Parameters("논리팩스번호").Value = c수신처메모
         lcmd.Parameters("비고사항").Value = c비고사항메모
         lcmd.Parameters("거래처").Value = config.xCPU
-        lcmd.Parameters("XCPU").Value = amoq       '로그온 사번
+        lcmd.Parameters("XCPU").Value = m로그온사번       '로그온 사번
 
 
         lcmd.CommandText = "insert into MSGTRAN20(발신시간,제목,발신전화번호,수신전화번호,전달내용,논리팩스번호,비고사항,거래처,XCPU) values(" _
@@ -160,7 +160,7 @@ Partial Public Class SMSimg
         frm = New LMS_ask
         frm.is문자일괄발송 = True
         frm.FpS = fpS
-        frm.f = amos
+        frm.f = mLMSFp유틸
         frm.tb전달내용 = tb전달내용
         frm.p전달내용 = F전달내용(tb수신처메모.Text, tb비고사항메모.Text, "", "", "")
 
@@ -170,16 +170,16 @@ Partial Public Class SMSimg
 
 
             frm.ShowDialog()
-            ampo = frm.LMS_ask리턴값
-            If ampo = -1 Then Exit Sub '취소 했음
+            nLMS선택 = frm.LMS_ask리턴값
+            If nLMS선택 = -1 Then Exit Sub '취소 했음
 
             n송신건수 = frm.n송신예상건수
         Else
-            ampo = 2 'LMS로
+            nLMS선택 = 2 'LMS로
             ' Without the dialog, the send count is simply the number of rows whose 발송 cell is
             ' True.
             For i = fpS.RowCount - 1 To 0 Step -1
-                If fpS.Cells(i, amos.pos("발송", True, True)).Value = True Then
+                If fpS.Cells(i, mLMSFp유틸.pos("발송", True, True)).Value = True Then
                     xx += 1
                 End If
             Next
@@ -199,12 +199,12 @@ Partial Public Class SMSimg
         n건수 = -1 : c전화번호 = ""
         For i = 0 To fpS.RowCount - 1
 
-            If fpS.Cells(i, amos.pos("발송", True, True)).Value = True Then
-                c전화번호 = fpS.Cells(i, amos.pos("전화번호", True, True)).Text
+            If fpS.Cells(i, mLMSFp유틸.pos("발송", True, True)).Value = True Then
+                c전화번호 = fpS.Cells(i, mLMSFp유틸.pos("전화번호", True, True)).Text
 
                 For xdx = i To fpS.RowCount - 1
-                    If xdx > i AndAlso fpS.Cells(xdx, amos.pos("발송", True, True)).Value = True Then
-                        직전전화번호 = fpS.Cells(xdx, amos.pos("전화번호", True, True)).Text
+                    If xdx > i AndAlso fpS.Cells(xdx, mLMSFp유틸.pos("발송", True, True)).Value = True Then
+                        직전전화번호 = fpS.Cells(xdx, mLMSFp유틸.pos("전화번호", True, True)).Text
                         If c전화번호 = 직전전화번호 Then
                             n중복건수 += 1
                             If n건수 = -1 Then
@@ -240,17 +240,17 @@ Partial Public Class SMSimg
 
 
         For i = 0 To fpS.RowCount - 1
-            If fpS.Cells(i, amos.pos("발송", True, True)).Value = True Then
+            If fpS.Cells(i, mLMSFp유틸.pos("발송", True, True)).Value = True Then
 
                 ' Each row sends its own text and memo columns; the form's text boxes are not used
                 ' in this loop.
-                n리턴값 = F송신(fpS.Cells(i, amos.pos("전화번호", True, True)).Text _
-                        , fpS.Cells(i, amos.pos("전달내용", True, True)).Text _
-                        , fpS.Cells(i, amos.pos("수신처", True, True)).Text _
-                        , fpS.Cells(i, amos.pos("비고사항", True, True)).Text _
-                        , fpS.Cells(i, amos.pos("관계", True, True)).Text _
-                        , fpS.Cells(i, amos.pos("약칭", True, True)).Text _
-                        , fpS.Cells(i, amos.pos("주석", True, True)).Text)
+                n리턴값 = F송신(fpS.Cells(i, mLMSFp유틸.pos("전화번호", True, True)).Text _
+                        , fpS.Cells(i, mLMSFp유틸.pos("전달내용", True, True)).Text _
+                        , fpS.Cells(i, mLMSFp유틸.pos("수신처", True, True)).Text _
+                        , fpS.Cells(i, mLMSFp유틸.pos("비고사항", True, True)).Text _
+                        , fpS.Cells(i, mLMSFp유틸.pos("관계", True, True)).Text _
+                        , fpS.Cells(i, mLMSFp유틸.pos("약칭", True, True)).Text _
+                        , fpS.Cells(i, mLMSFp유틸.pos("주석", True, True)).Text)
                 ' After the first failed row, the loop stops and later rows are not attempted.
                 If n리턴값 = -1 Then Exit For
             End If
@@ -293,10 +293,10 @@ Partial Public Class SMSimg
 
         fpS.RowCount += 1
         n = fpS.RowCount - 1
-        fpS.Cells(n, amos.pos("발송", True, True)).Value = True
-        fpS.Cells(n, amos.pos("전화번호", True, True)).Text = tb휴대폰번호.Text
-        fpS.Cells(n, amos.pos("수신처", True, True)).Text = tb수신처메모.Text
-        fpS.Cells(n, amos.pos("비고사항", True, True)).Text = tb비고사항메모.Text
+        fpS.Cells(n, mLMSFp유틸.pos("발송", True, True)).Value = True
+        fpS.Cells(n, mLMSFp유틸.pos("전화번호", True, True)).Text = tb휴대폰번호.Text
+        fpS.Cells(n, mLMSFp유틸.pos("수신처", True, True)).Text = tb수신처메모.Text
+        fpS.Cells(n, mLMSFp유틸.pos("비고사항", True, True)).Text = tb비고사항메모.Text
 
         ' The red border on the save button is set whenever a row is added here.
         bt목록저장.FlatAppearance.BorderColor = ColorTranslator.FromHtml("#FF0000")
@@ -322,7 +322,7 @@ Partial Public Class SMSimg
         If fpS.RowCount > 0 And e.ColumnHeader = True And e.Column = 0 Then
             Dim b초기화, b선택 As Boolean
             For i = 0 To fpS.RowCount - 1
-                If fpS.Cells(i, amos.pos("전화번호", True, True)).Text = "" Then
+                If fpS.Cells(i, mLMSFp유틸.pos("전화번호", True, True)).Text = "" Then
                     fpS.Cells(i, 0).Value = False
                 Else
                     If b초기화 = False Then
@@ -333,7 +333,7 @@ Partial Public Class SMSimg
                 End If
             Next
         End If
-        amow = e.ColumnHeader
+        is헤더클릭 = e.ColumnHeader
     End Sub
 
     ''' <summary>
@@ -345,7 +345,7 @@ Partial Public Class SMSimg
         Dim i As Integer
         F중복체크 = True
         For i = 0 To fpS.RowCount - 1
-            If c전화번호 = fpS.Cells(i, amos.pos("전화번호", True, True)).Text Then
+            If c전화번호 = fpS.Cells(i, mLMSFp유틸.pos("전화번호", True, True)).Text Then
                 Return False
             End If
         Next
