@@ -6,11 +6,11 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Reused by F사원고정처리; each lookup there replaces it with a new command.
     ''' </summary>
-    Private aodu As OleDbCommand
+    Private cmd공용 As OleDbCommand
     ''' <summary>
     ''' Set to True once the customer confirmation has reached EditMode.
     ''' </summary>
-    Private aoem As Boolean
+    Private is상호확인완료 As Boolean
 
     ''' <summary>
     ''' Runs after a customer is picked. The customer passes a fixed-customer rule and a class
@@ -220,7 +220,7 @@ p1:
 
             Call EditMode(conn2, True, someflag)
 
-            aoem = True
+            is상호확인완료 = True
         End If
         conn2.Close()
         Cursor = Cursors.Arrow
@@ -256,21 +256,21 @@ p1:
         If config.cfgFGUR_SA = 1 AndAlso mCust > Nothing AndAlso GuraeReadFast(ParamConn, "SAYYMMDD", mCust, False, False) <> "" Then      '동일거래처 최근그랍..
             ' Opens the connection when the caller passes a closed one.
             If ParamConn.State <> ConnectionState.Open Then ParamConn.Open()
-            aodu = ParamConn.CreateCommand
-            aodu.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE DESC"
-            mSa = NullToNum(aodu.ExecuteScalar())
+            cmd공용 = ParamConn.CreateCommand
+            cmd공용.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE DESC"
+            mSa = NullToNum(cmd공용.ExecuteScalar())
             GoTo p1
         ElseIf config.cfgFGUR_SA = 2 AndAlso mCust > Nothing AndAlso GuraeReadFast(ParamConn, "checkdate ", mCust, False, False) <> "" Then      '동일거래처 최초그랍..
             If ParamConn.State <> ConnectionState.Open Then ParamConn.Open()
-            aodu = ParamConn.CreateCommand
-            aodu.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE ASC"
-            mSa = NullToNum(aodu.ExecuteScalar())
+            cmd공용 = ParamConn.CreateCommand
+            cmd공용.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE ASC"
+            mSa = NullToNum(cmd공용.ExecuteScalar())
             GoTo p1
         ElseIf config.cfgFGUR_SA = 3 AndAlso mCust > Nothing AndAlso GuraeReadFast(ParamConn, "poldcode ", mCust, False, False) <> "" Then
             If ParamConn.State <> ConnectionState.Open Then ParamConn.Open()
-            aodu = ParamConn.CreateCommand
-            aodu.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE DESC"
-            mSa = NullToNum(aodu.ExecuteScalar())
+            cmd공용 = ParamConn.CreateCommand
+            cmd공용.CommandText = "SELECT SACODE from ioSheet where ATONG = True and ACUST=" & GuraeReadFast(ParamConn, "MJI", mCust, False, False) & " ORDER BY ACREDATE DESC"
+            mSa = NullToNum(cmd공용.ExecuteScalar())
         ElseIf ctm영업란고정.Checked Then
             mSa = config.cfg영업고정코드
         End If

@@ -96,9 +96,9 @@ Partial Public Class TIOSHEET
 		' With cfgJUNPO_REP = 1, looks for a slip with the same date and number in the table named
 		' from DrLeft(mDate, 2); purchase kinds match on mJi, the others on mCust.
 		If config.cfgJUNPO_REP = 1 Then
-			aodu = Cnn.CreateCommand()
+			cmd공용 = Cnn.CreateCommand()
 
-			With aodu
+			With cmd공용
 				If (InWorkKind = 22) Or (InWorkKind = 23) Or ((InWorkKind = 19) And (config.cfgFJUNINP10 = 2)) Then
 					.CommandText = "Select 매입전표번호" & " FROM 전표." & DrLeft(mDate, 2) & " Where 입력날짜 =?" & " and 매입전표번호=" & CStr(mJunNo) & " and 거래처코드=" & CStr(mJi) & " and 반품거래처코드=" & CStr(mJi) & ""
 				Else
@@ -184,30 +184,30 @@ Partial Public Class TIOSHEET
 				If config.x사원고정 > 0 Then
 					mSa = config.x사원고정
 				ElseIf (config.cfgFGURJI_SA = 1) AndAlso DBUtil.GuraeRead("GURAE.출고처", mJi, False, False) <> "" Then
-					aodu = Cnn.CreateCommand()
-					aodu.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
-					aodu.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.출고처", mJi, False, False)))
-					mSa = Convert.ToInt32(NullToNum(aodu.ExecuteScalar()))
+					cmd공용 = Cnn.CreateCommand()
+					cmd공용.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
+					cmd공용.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.출고처", mJi, False, False)))
+					mSa = Convert.ToInt32(NullToNum(cmd공용.ExecuteScalar()))
 				ElseIf (config.cfgFGURJI_SA = 2) AndAlso DBUtil.GuraeRead("GURAE.입금처", mJi, False, False) <> "" Then
-					aodu = Cnn.CreateCommand()
-					aodu.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
-					aodu.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.입금처", mJi, False, False)))
-					mSa = Convert.ToInt32(NullToNum(aodu.ExecuteScalar()))
+					cmd공용 = Cnn.CreateCommand()
+					cmd공용.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
+					cmd공용.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.입금처", mJi, False, False)))
+					mSa = Convert.ToInt32(NullToNum(cmd공용.ExecuteScalar()))
 				ElseIf (config.cfgFGURJI_SA = 3) AndAlso DBUtil.GuraeRead("GURAE.출금처", mJi, False, False) <> "" Then
-					aodu = Cnn.CreateCommand()
-					aodu.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
-					aodu.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.출금처", mJi, False, False)))
-					mSa = Convert.ToInt32(NullToNum(aodu.ExecuteScalar()))
+					cmd공용 = Cnn.CreateCommand()
+					cmd공용.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
+					cmd공용.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.출금처", mJi, False, False)))
+					mSa = Convert.ToInt32(NullToNum(cmd공용.ExecuteScalar()))
 				ElseIf (config.cfgFGURJI_SA = 4) AndAlso DBUtil.GuraeRead("GURAE.지판", mCust, False, False) <> "" Then
-					aodu = Cnn.CreateCommand()
-					aodu.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
-					aodu.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.지판", mCust, False, False)))
-					mSa = Convert.ToInt32(NullToNum(aodu.ExecuteScalar()))
+					cmd공용 = Cnn.CreateCommand()
+					cmd공용.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
+					cmd공용.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.지판", mCust, False, False)))
+					mSa = Convert.ToInt32(NullToNum(cmd공용.ExecuteScalar()))
 				ElseIf (config.cfgFGURJI_SA = 5) AndAlso DBUtil.GuraeRead("GURAE.대행사", mCust, False, False) <> "" Then
-					aodu = Cnn.CreateCommand()
-					aodu.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
-					aodu.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.대행사", mCust, False, False)))
-					mSa = Convert.ToInt32(NullToNum(aodu.ExecuteScalar()))
+					cmd공용 = Cnn.CreateCommand()
+					cmd공용.CommandText = "Select 사원번호" & " From GURAE.거래처 Where 거래처코드=?"
+					cmd공용.Parameters.AddWithValue("@거래처코드", CStr(DBUtil.GuraeRead("GURAE.대행사", mCust, False, False)))
+					mSa = Convert.ToInt32(NullToNum(cmd공용.ExecuteScalar()))
 				ElseIf ctm영업란고정.Checked Then
 					mSa = config.cfg영업고정코드
 				End If
@@ -385,10 +385,10 @@ Partial Public Class TIOSHEET
 
 
 	Public Sub bt저장_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt저장.Click
-		aoim()
+		F저장실행()
 	End Sub
 
-	Private Function aoim() As Boolean
+	Private Function F저장실행() As Boolean
 
 		' An edited slip must pass F날짜규칙점검 for its date; otherwise the function exits before saving
 		' and returns False.

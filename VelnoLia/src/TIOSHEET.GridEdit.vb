@@ -173,7 +173,7 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' Saves the current IME mode only for column groups whose setting is 3, so fp_EditModeOn can
-    ''' restore it next time. aokb(True) then runs for every column.
+    ''' restore it next time. F줄폭조정(True) then runs for every column.
     ''' </summary>
     Private Sub fp_EditModeOff(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.EditModeOff
         Dim mCol As Int32
@@ -187,7 +187,7 @@ Partial Public Class TIOSHEET
         ElseIf mCol = f.pos(SPEC, True, True) Then
             If config.cfgFHAN_ON1 = 3 Then mIme규격 = fp.ImeMode
         End If
-        aokb(True)
+        F줄폭조정(True)
     End Sub
 
     ''' <summary>
@@ -249,18 +249,18 @@ Partial Public Class TIOSHEET
     End Sub
 
     ''' <summary>
-    ''' Sets the active cell, calls aokb with True and then False, and reopens edit mode so typing
+    ''' Sets the active cell, calls F줄폭조정 with True and then False, and reopens edit mode so typing
     ''' can continue in the new cell.
     ''' </summary>
     Private Sub F셀편집이동(ByVal row As Int32, ByVal col As Int32)
         fpS.SetActiveCell(row, col)
 
-        aokb(True)
-        aokb(False)
+        F줄폭조정(True)
+        F줄폭조정(False)
         fp.EditMode = True
 
         If (InWorkKind = 15 Or InWorkKind = 10 Or InWorkKind = 7 Or InWorkKind = 8) And col = f.pos(IPSAE2, True, True) Then
-            aoem = True
+            is상호확인완료 = True
         End If
 
     End Sub

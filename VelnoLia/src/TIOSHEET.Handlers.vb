@@ -138,10 +138,10 @@ Partial Public Class TIOSHEET
     Private Sub tb비고_TextChanged(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles tb비고1.TextChanged, tb비고2.TextChanged, tb송장.TextChanged
     End Sub
     ''' <summary>
-    ''' mUpdate is set by a key press here only while aody is True.
+    ''' mUpdate is set by a key press here only while is편집가능 is True.
     ''' </summary>
     Private Sub tb비고_KeyDown(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.Windows.Forms.KeyEventArgs) Handles tb비고1.KeyDown, tb비고2.KeyDown, tb송장.KeyDown
-        If aody = True Then
+        If is편집가능 = True Then
             mUpdate = True
         End If
     End Sub
@@ -216,8 +216,8 @@ Partial Public Class TIOSHEET
         OilUtil.bt주문찾기()
     End Sub
     ''' <summary>
-    ''' Clears the customer, second customer, employee and branch codes and names, plus aoev and
-    ''' aoew; mDate, mJunNo and the total fields are left alone, so initSum has to be called
+    ''' Clears the customer, second customer, employee and branch codes and names, plus n헤더거래처 and
+    ''' n헤더지점; mDate, mJunNo and the total fields are left alone, so initSum has to be called
     ''' separately to reset totals.
     ''' </summary>
     Public Sub init전표()
@@ -228,8 +228,8 @@ Partial Public Class TIOSHEET
         mSaName = ""
         mJi = 0
         mJiName = ""
-        aoev = 0
-        aoew = 0
+        n헤더거래처 = 0
+        n헤더지점 = 0
     End Sub
     ''' <summary>
     ''' Zeroes every total field; with is집계항목only True the two JUNJAN balances survive, so

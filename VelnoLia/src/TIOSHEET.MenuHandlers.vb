@@ -171,10 +171,10 @@ Partial Public Class TIOSHEET
     ''' tick.
     ''' </summary>
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
-        If aoem Then
+        If is상호확인완료 Then
             fp.EditMode = True
 
-            aoem = False
+            is상호확인완료 = False
         End If
         If aoen Then
             aoen = False
@@ -235,13 +235,13 @@ Partial Public Class TIOSHEET
     Private Sub ToolStrip1_Click(sender As Object, e As EventArgs) Handles ToolStrip1.Click
 
         ' Works only in update mode with at least one row and a valid active row, then passes the
-        ' active cell to aokj.
+        ' active cell to F셀재편집.
         If mUpdate = True Then
             Dim i As Integer = fpS.ActiveRowIndex
             Dim j As Integer = fpS.ActiveColumnIndex
 
             If fpS.RowCount = 0 Or i < 0 Then Exit Sub
-            aokj(i, j)
+            F셀재편집(i, j)
         End If
     End Sub
 
@@ -352,7 +352,7 @@ Partial Public Class TIOSHEET
         lnv_rowad("쇼핑몰번호") = LinuxMjdRec
         lnv_table.Rows.Add(lnv_rowad)
         lnv_da.Update(lnv_table)
-        aoiu(True)
+        F인쇄완료표시(True)
         MsgBox("하나로연동 처리를 하였습니다", MsgBoxStyle.Information, "하나로연동!")
     End Sub
 
@@ -402,8 +402,8 @@ Partial Public Class TIOSHEET
         Dim owin As LanlaBex = New LanlaBex()
         owin.pkind = InWorkKind
         owin.p청구 = mCust
-        owin.p발신 = aoev
-        owin.p수신 = aoew
+        owin.p발신 = n헤더거래처
+        owin.p수신 = n헤더지점
 
         If owin.ShowDialog() = DialogResult.OK Then
             oConnection = New OleDbConnection(ConnStr)

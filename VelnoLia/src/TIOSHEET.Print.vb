@@ -200,7 +200,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 util.cfg("cfg_b계정인쇄_오류발생", "0")
                 ' BARCODEPRT_TF is always True here, so the mini-printer path always logs the
                 ' issue.
-                Me.aoiu(BARCODEPRT_TF)
+                Me.F인쇄완료표시(BARCODEPRT_TF)
 
                 '160928 버그 - 해결
                 If util.cfg숫자("cfg_b계정인쇄_entercall", True, "") = 0 Then
@@ -223,14 +223,14 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 BARCODEPRT_TF = fu.is인쇄완료버튼
                 m납품예정일체크 = fu.is납품예정일체크
             End If
-            Me.aoiu(BARCODEPRT_TF)
+            Me.F인쇄완료표시(BARCODEPRT_TF)
             '-----------------------------------------------------------------------------------------
         Else
             ' The question appears only when the VIP check and the external-output setting both
             ' pass. Answering No picks the external route, and any other path falls to TGPR인쇄.
             If MainUt.VIP유료(False) AndAlso util.cfg숫자("거래표-외부제작출력", True, "") >= 1 AndAlso MsgBox("TG 프린터로 인쇄하시겠습니까?", MsgBoxStyle.YesNo, "바코드 인쇄") = MsgBoxResult.No Then
                 If util.cfg숫자("거래표-외부제작방식", True, "") = 3 Then
-                    ' External method 3 hands off to aomy and returns before aoiu, so no issue is
+                    ' External method 3 hands off to aomy and returns before F인쇄완료표시, so no issue is
                     ' logged here.
                     Me.aomy(Me.mJunNo)
                     Exit Sub
@@ -239,7 +239,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             Else
                 BARCODEPRT_TF = Me.OilUtil.TGPR인쇄(False, False)
             End If
-            Me.aoiu(BARCODEPRT_TF)
+            Me.F인쇄완료표시(BARCODEPRT_TF)
             If util.cfg숫자("cfg_b계정인쇄_entercall", True, "") = 0 Then
                 Me.GoNextRow(True, True)
             Else
@@ -250,7 +250,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     End Sub
 
     '120628 추가
-    Private Sub aoiu(ByVal is인쇄완료 As Boolean)
+    Private Sub F인쇄완료표시(ByVal is인쇄완료 As Boolean)
         Dim cn As OleDbConnection = New OleDbConnection(VelnoLia.config.ConnStr)
         cn.Open()
         Dim CUST As Integer = Me.mCust

@@ -7,7 +7,7 @@ Partial Public Class TIOSHEET
     ''' Shared handler for many context-menu items and two buttons; the sender's Name picks the
     ''' action inside ctmWORK. The active row and column are read before ctmWORK runs, so F셀편집이동
     ''' receives the cell that was active at the click even if ctmWORK moves the selection. F셀편집이동
-    ''' runs only when aody is true, and any exception it raises is discarded.
+    ''' runs only when is편집가능 is true, and any exception it raises is discarded.
     ''' </summary>
     Private Sub ctmWORK_Click(pSender As Object, pE As EventArgs) Handles ctm거래처최근거래.Click, ctm품목최근거래.Click, ctm거래처품목최근거래.Click, ctm거래처조회.Click, ctm품목조회.Click, ctm품목수정.Click, ctm거래처원장.Click, ctm품목원장.Click, ctm대체거래처원장.Click, ctm대체거래처조회.Click, ctm대체거래처수정.Click, ctm대체거래처품목최근거래.Click, ctm대체거래처최근거래.Click, bt비고1.Click, bt비고2.Click, ctm거래처수정.Click, ctmSMS거래처.Click, ctmSMS대체거래처.Click, ctmSMS영업.Click, bt거래처비고제목.Click, ctm연간거래현황.Click, ctm연간거래현황대체.Click, ctm사원조회.Click, ctm사원수정.Click, ctm입력시각조회.Click, ctmLOT조회.Click
         Dim pROW, pCOL As Integer
@@ -15,7 +15,7 @@ Partial Public Class TIOSHEET
         pCOL = fpS.ActiveColumnIndex
         OilUtil.ctmWORK(pSender.Name)
         Try
-            If aody Then
+            If is편집가능 Then
                 F셀편집이동(pROW, pCOL)
             End If
         Catch ex As Exception
@@ -460,14 +460,14 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' Writes the form's current 거래처, 사번, 사자, 기록일 and 전표번호 values into 마스타, using a command created
-    ''' from the caller's connection and kept in aodu. Any failure is passed to F에러리포트 with its
+    ''' from the caller's connection and kept in cmd공용. Any failure is passed to F에러리포트 with its
     ''' message and is not rethrown.
     ''' </summary>
     Public Function F마스타보호(ParamConn As OleDbConnection)
         Try
-            aodu = ParamConn.CreateCommand()
-            aodu.CommandText = "UPDATE 마스타 SET 마스타.거래처=" & mCust & ",마스타.사번=" & mJi & ",마스타.사자=" & mSa & ",마스타.기록일=" & mDate & ",마스타.전표번호=" & mJunNo
-            aodu.ExecuteNonQuery()
+            cmd공용 = ParamConn.CreateCommand()
+            cmd공용.CommandText = "UPDATE 마스타 SET 마스타.거래처=" & mCust & ",마스타.사번=" & mJi & ",마스타.사자=" & mSa & ",마스타.기록일=" & mDate & ",마스타.전표번호=" & mJunNo
+            cmd공용.ExecuteNonQuery()
         Catch ex As Exception
             F에러리포트("마스타 업데이트 중 에러 < " & ex.Message, "", False)
         End Try

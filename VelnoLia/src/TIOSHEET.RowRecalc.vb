@@ -231,21 +231,21 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         If config.cfgFWORK = 38 Then
             Me.aoec = fpS.Cells(mRow, f.pos("품목사양", True, True)).Text
             Call F셀편집이동(mRow, f.pos("수량", True, True))
-        ElseIf Not aojf(mRow, f.pos("수량", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("수량", True, True)) Then
             Call F셀편집이동(mRow, f.pos("수량", True, True))
-        ElseIf Not aojf(mRow, f.pos("단가", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("단가", True, True)) Then
             Call F셀편집이동(mRow, f.pos("단가", True, True))
-        ElseIf Not aojf(mRow, f.pos("단가 2", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("단가 2", True, True)) Then
             Call F셀편집이동(mRow, f.pos("단가 2", True, True))
-        ElseIf Not aojf(mRow, f.pos("총금액", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("총금액", True, True)) Then
             Call F셀편집이동(mRow, f.pos("총금액", True, True))
-        ElseIf Not aojf(mRow, f.pos("품목사양", True, True)) Then
-            Call aohg(False)
+        ElseIf Not F셀잠김(mRow, f.pos("품목사양", True, True)) Then
+            Call F품목사양이동(False)
 
-        ElseIf Not aojf(mRow, f.pos("카드값제외", True, True)) Then
-            Call aohm()
-        ElseIf Not aojf(mRow, f.pos("사입점", True, True)) Then
-            Call aohn()
+        ElseIf Not F셀잠김(mRow, f.pos("카드값제외", True, True)) Then
+            Call F카드값제외이동()
+        ElseIf Not F셀잠김(mRow, f.pos("사입점", True, True)) Then
+            Call F사입점이동()
 
         Else
             Call aohj()
@@ -269,7 +269,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         If mGO Then
             Call GoEmptyRow(-1)
         Else
-            If Not aojf(mRow, f.pos("수량", True, True)) Then
+            If Not F셀잠김(mRow, f.pos("수량", True, True)) Then
                 mQty = util.drVAL(fpS.Cells(mRow, f.pos("수량", True, True)).Text, True)
                 mDqty = util.drVAL(fpS.Cells(mRow, f.pos("부과수량", True, True)).Text, True)
                 ' An empty or zero quantity becomes 1 before the conversion runs.
@@ -296,19 +296,19 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Call F행금액계산()
 
         ' 수량2 is chosen only outside mode 38, when cfgFJUNINP5 is 5 or 6.
-        If config.cfgFWORK <> 38 AndAlso Not aojf(mRow, f.pos("수량", True, True)) AndAlso util.ASCAN(New Integer() {5, 6}, config.cfgFJUNINP5) > -1 Then
+        If config.cfgFWORK <> 38 AndAlso Not F셀잠김(mRow, f.pos("수량", True, True)) AndAlso util.ASCAN(New Integer() {5, 6}, config.cfgFJUNINP5) > -1 Then
             Call F셀편집이동(mRow, f.pos("수량2", True, True))
-        ElseIf Not aojf(mRow, f.pos("수량", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("수량", True, True)) Then
             Call F셀편집이동(mRow, f.pos("수량", True, True))
-        ElseIf Not aojf(mRow, f.pos("단가", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("단가", True, True)) Then
             Call F셀편집이동(mRow, f.pos("단가", True, True))
-        ElseIf Not aojf(mRow, f.pos("품목사양", True, True)) Then
-            Call aohg(False)
+        ElseIf Not F셀잠김(mRow, f.pos("품목사양", True, True)) Then
+            Call F품목사양이동(False)
 
-        ElseIf Not aojf(mRow, f.pos("카드값제외", True, True)) Then
-            Call aohm()
-        ElseIf Not aojf(mRow, f.pos("사입점", True, True)) Then
-            Call aohn()
+        ElseIf Not F셀잠김(mRow, f.pos("카드값제외", True, True)) Then
+            Call F카드값제외이동()
+        ElseIf Not F셀잠김(mRow, f.pos("사입점", True, True)) Then
+            Call F사입점이동()
 
         Else
             Call aohj()
@@ -316,7 +316,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         End If
     End Sub
     ''' <summary>
-    ''' Refreshes the row display and moves to 수량, then 단가, or calls aohg when aojf returns True for
+    ''' Refreshes the row display and moves to 수량, then 단가, or calls F품목사양이동 when F셀잠김 returns True for
     ''' both.
     ''' </summary>
     Private Sub aohb()
@@ -331,12 +331,12 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         If config.cfgFWORK = 38 Then
             Me.aoed = fpS.Cells(mRow, f.pos("품목사양", True, True)).Text
             Call F셀편집이동(mRow, f.pos("수량", True, True))
-        ElseIf Not aojf(mRow, f.pos("수량", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("수량", True, True)) Then
             Call F셀편집이동(mRow, f.pos("수량", True, True))
-        ElseIf Not aojf(mRow, f.pos("단가", True, True)) Then
+        ElseIf Not F셀잠김(mRow, f.pos("단가", True, True)) Then
             Call F셀편집이동(mRow, f.pos("단가", True, True))
         Else
-            Call aohg(False)
+            Call F품목사양이동(False)
 
         End If
     End Sub

@@ -137,7 +137,7 @@ Partial Public Class TIOSHEET
             ' G_EDIT receives the aodg value from before this call, because aodg is set to True
             ' only on the next line.
             mSS = G_EDIT(mValue, mBar, False, aodg, False, False)
-            aodg = True : aokb(False)
+            aodg = True : F줄폭조정(False)
             ' Element 0 is turned into an Integer by implicit conversion under Option Strict Off,
             ' so text that is not numeric throws InvalidCastException.
             mValue = mSS(0)

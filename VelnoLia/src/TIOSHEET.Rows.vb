@@ -164,7 +164,7 @@ Partial Public Class TIOSHEET
     End Sub
 
 
-    Private Function aojf(ByVal nRow As Integer, ByVal nCol As Integer) As Boolean
+    Private Function F셀잠김(ByVal nRow As Integer, ByVal nCol As Integer) As Boolean
         Return fpS.Cells(nRow, nCol).Locked
     End Function
 

@@ -177,7 +177,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
 
         ' This single command object is reused for the duplicate check, every row's insert or
         ' update, the id lookup and the deletions.
-        aodu = ACN.CreateCommand '_______________________________________________________ SQL 명령
+        cmd공용 = ACN.CreateCommand '_______________________________________________________ SQL 명령
 
         ' Be변경 stays True only when nothing is queued for deletion and no row carries a record id,
         ' so every line is new.
@@ -197,9 +197,9 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         ' For an all-new slip that already has a number and customer, the scalar query counts
         ' existing rows. Any count above 0 means the number is taken.
         If Be변경 AndAlso mJunNo > 0 AndAlso mCust > 0 Then
-            aodu.CommandText = GetText(3369028) & TABLE_CODE & GetText(3369074) & mDate & GetText(3369106) _
+            cmd공용.CommandText = GetText(3369028) & TABLE_CODE & GetText(3369074) & mDate & GetText(3369106) _
              & mJunNo & GetText(3369130) & mCust
-            If aodu.ExecuteScalar() > 0 Then
+            If cmd공용.ExecuteScalar() > 0 Then
                 ' jm is fetched only for the message. mJunNo then takes a separate new number.
                 jm = F신규번호(ACN, mDate, "", "", True)
                 MsgBox(GetText(3369156) & mJunNo & GetText(3369166) & jm & GetText(3369226), MsgBoxStyle.Information, GetText(3369248))
@@ -233,7 +233,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Dim msgBuf As String, REMARK As String, str매입처 As String
         Dim i매출구분%, 순번%
         Dim TR As OleDbTransaction = ACN.BeginTransaction()
-        aodu.Transaction = TR
+        cmd공용.Transaction = TR
         For r = 0 To F논리행수() - 1
             iFee = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369276), True, True)).Value)
             iP_CHA = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369288), True, True)).Value)
@@ -276,25 +276,25 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                 ' OleDb binds text commands by position, so the order of these Add calls must
                 ' match the placeholders in each statement. The names used to assign values below
                 ' only find the parameter object. Parameters are rebuilt for every row.
-                aodu.Parameters.Clear()
-                aodu.Parameters.Add(GetText(3369362), OleDbType.Integer) 'FJUNNO AS 전표순번,
-                aodu.Parameters.Add(GetText(3369374), OleDbType.Integer) 'FORDERCHA AS 거래처순번,
-                aodu.Parameters.Add(GetText(3369392), OleDbType.VarWChar, 8) 'FJUNDATE AS 전표일자,
-                aodu.Parameters.Add(GetText(3369408), OleDbType.Integer) 'FITEMCODE AS 거래품목,
-                aodu.Parameters.Add(GetText(3369430), OleDbType.Integer) 'FEECODE AS 거래항목,
-                aodu.Parameters.Add(GetText(3369444), OleDbType.Integer) 'Firitemcode AS 입고거래처,
-                aodu.Parameters.Add(GetText(3369458), OleDbType.VarWChar, 255) 'REMARK AS 비고,
-                aodu.Parameters.Add(GetText(3369472), OleDbType.Decimal) 'FEARR AS 단가금액,
-                aodu.Parameters.Add(GetText(3369488), OleDbType.Decimal) 'FSU AS 거래수량,
-                aodu.Parameters.Add(GetText(3369498), OleDbType.Decimal) 'FS_EE AS 공급가액,
-                aodu.Parameters.Add(GetText(3369510), OleDbType.Decimal) 'FVAT_EE AS 부가세액,
-                aodu.Parameters.Add(GetText(3369522), OleDbType.Integer) 'Fvrticode AS 매출전표,
-                aodu.Parameters.Add(GetText(3369532), OleDbType.Integer) 'FOrd순번 AS 주문순번,
-                aodu.Parameters.Add(GetText(3369550), OleDbType.Decimal) 'Fmemo2 AS 할인액,
-                aodu.Parameters.Add(GetText(3369562), OleDbType.Integer) 'FCUSTCODE AS 주문거래처,
-                aodu.Parameters.Add(GetText(3369578), OleDbType.VarWChar, 255) 'FTEL AS 주문전화,
-                aodu.Parameters.Add(GetText(3369594), OleDbType.VarWChar, 255) 'fCUST_ADD AS 주문ADD,
-                aodu.Parameters.Add(GetText(3369610), OleDbType.Integer) 'Fdata_nno AS 분식번호
+                cmd공용.Parameters.Clear()
+                cmd공용.Parameters.Add(GetText(3369362), OleDbType.Integer) 'FJUNNO AS 전표순번,
+                cmd공용.Parameters.Add(GetText(3369374), OleDbType.Integer) 'FORDERCHA AS 거래처순번,
+                cmd공용.Parameters.Add(GetText(3369392), OleDbType.VarWChar, 8) 'FJUNDATE AS 전표일자,
+                cmd공용.Parameters.Add(GetText(3369408), OleDbType.Integer) 'FITEMCODE AS 거래품목,
+                cmd공용.Parameters.Add(GetText(3369430), OleDbType.Integer) 'FEECODE AS 거래항목,
+                cmd공용.Parameters.Add(GetText(3369444), OleDbType.Integer) 'Firitemcode AS 입고거래처,
+                cmd공용.Parameters.Add(GetText(3369458), OleDbType.VarWChar, 255) 'REMARK AS 비고,
+                cmd공용.Parameters.Add(GetText(3369472), OleDbType.Decimal) 'FEARR AS 단가금액,
+                cmd공용.Parameters.Add(GetText(3369488), OleDbType.Decimal) 'FSU AS 거래수량,
+                cmd공용.Parameters.Add(GetText(3369498), OleDbType.Decimal) 'FS_EE AS 공급가액,
+                cmd공용.Parameters.Add(GetText(3369510), OleDbType.Decimal) 'FVAT_EE AS 부가세액,
+                cmd공용.Parameters.Add(GetText(3369522), OleDbType.Integer) 'Fvrticode AS 매출전표,
+                cmd공용.Parameters.Add(GetText(3369532), OleDbType.Integer) 'FOrd순번 AS 주문순번,
+                cmd공용.Parameters.Add(GetText(3369550), OleDbType.Decimal) 'Fmemo2 AS 할인액,
+                cmd공용.Parameters.Add(GetText(3369562), OleDbType.Integer) 'FCUSTCODE AS 주문거래처,
+                cmd공용.Parameters.Add(GetText(3369578), OleDbType.VarWChar, 255) 'FTEL AS 주문전화,
+                cmd공용.Parameters.Add(GetText(3369594), OleDbType.VarWChar, 255) 'fCUST_ADD AS 주문ADD,
+                cmd공용.Parameters.Add(GetText(3369610), OleDbType.Integer) 'Fdata_nno AS 분식번호
 
                 iRec = CInt(fpS.Cells(F논리행첫줄(r), f.pos(GetText(3369626), True, True)).Value)
                 ' The slip number comes from the cell text through drVAL rather than from the cell
@@ -317,18 +317,18 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                         & fpS.Cells(F논리행둘째줄(r), f.pos(GetText(3369778), True, True)).Text & GetText(3369788) _
                         & fpS.Cells(F논리행둘째줄(r), f.pos(GetText(3369794), True, True)).Text
                 End If
-                aodu.Parameters(GetText(3369802)).Value = iJun   'FJUNNO  AS 전표순번
-                aodu.Parameters(GetText(3369814)).Value = iOrd   'FORDERCHA  AS 거래처순번
-                aodu.Parameters(GetText(3369832)).Value = mDate   'FJUNDATE  AS 전표일자
-                aodu.Parameters(GetText(3369848)).Value = iW_CHA   'FITEMCODE  AS 거래품목
-                aodu.Parameters(GetText(3369870)).Value = iP_CHA
-                aodu.Parameters(GetText(3369884)).Value = iFee   'FEECODE  AS 거래항목
+                cmd공용.Parameters(GetText(3369802)).Value = iJun   'FJUNNO  AS 전표순번
+                cmd공용.Parameters(GetText(3369814)).Value = iOrd   'FORDERCHA  AS 거래처순번
+                cmd공용.Parameters(GetText(3369832)).Value = mDate   'FJUNDATE  AS 전표일자
+                cmd공용.Parameters(GetText(3369848)).Value = iW_CHA   'FITEMCODE  AS 거래품목
+                cmd공용.Parameters(GetText(3369870)).Value = iP_CHA
+                cmd공용.Parameters(GetText(3369884)).Value = iFee   'FEECODE  AS 거래항목
                 ' An empty remark is stored as the fixed fallback text, not as an empty string.
-                aodu.Parameters(GetText(3369898)).Value = StrIF(msgBuf = "", GetText(3369912), msgBuf)   'REMARK  AS 비고
-                aodu.Parameters(GetText(3369918)).Value = dEARR   'FEARR  AS 단가금액
-                aodu.Parameters(GetText(3369934)).Value = dSU   'FSU  AS 거래수량
-                aodu.Parameters(GetText(3369944)).Value = dVAT_E
-                aodu.Parameters(GetText(3369956)).Value = d할인액
+                cmd공용.Parameters(GetText(3369898)).Value = StrIF(msgBuf = "", GetText(3369912), msgBuf)   'REMARK  AS 비고
+                cmd공용.Parameters(GetText(3369918)).Value = dEARR   'FEARR  AS 단가금액
+                cmd공용.Parameters(GetText(3369934)).Value = dSU   'FSU  AS 거래수량
+                cmd공용.Parameters(GetText(3369944)).Value = dVAT_E
+                cmd공용.Parameters(GetText(3369956)).Value = d할인액
                 ' The line amount is price times quantity, rounded to two places. For example,
                 ' 1234.5 × 3 gives 3703.5.
                 Dim A금액 As Decimal = ROUND(dEARR * dSU, 2)
@@ -362,30 +362,30 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                                & GetText(3370146) & TRG(gac, config.xxPICGUM, GetText(3370208)).Trim() _
                                & GetText(3370214), MsgBoxStyle.Information, GetText(3370240))
                     ' After the message, gac replaces the value stored in this parameter.
-                    aodu.Parameters(GetText(3370274)).Value = gac
+                    cmd공용.Parameters(GetText(3370274)).Value = gac
                     If d할인액 > 0 Then
                         ' With a discount present, this parameter becomes one tenth of quantity ×
                         ' price. For example, 3 × 1000 gives 300.
-                        aodu.Parameters(GetText(3370286)).Value = dSU * dEARR * 0.1
+                        cmd공용.Parameters(GetText(3370286)).Value = dSU * dEARR * 0.1
                     End If
                 End If
-                aodu.Parameters(GetText(3370298)).Value = i매출구분 '매출전표그룹
-                aodu.Parameters(GetText(3370308)).Value = jI_CHA   'F입고거래처
-                aodu.Parameters(GetText(3370326)).Value = d주문순번   'FORDSEQ  AS 주문순번
-                aodu.Parameters(GetText(3370338)).Value = 0
-                aodu.Parameters(GetText(3370354)).Value = str매입처
-                aodu.Parameters(GetText(3370370)).Value = 순번
+                cmd공용.Parameters(GetText(3370298)).Value = i매출구분 '매출전표그룹
+                cmd공용.Parameters(GetText(3370308)).Value = jI_CHA   'F입고거래처
+                cmd공용.Parameters(GetText(3370326)).Value = d주문순번   'FORDSEQ  AS 주문순번
+                cmd공용.Parameters(GetText(3370338)).Value = 0
+                cmd공용.Parameters(GetText(3370354)).Value = str매입처
+                cmd공용.Parameters(GetText(3370370)).Value = 순번
 
-                ' In work mode 8, fee codes 1 and 3 overwrite the two order parameters with aoev
-                ' and aoew.
+                ' In work mode 8, fee codes 1 and 3 overwrite the two order parameters with n헤더거래처
+                ' and n헤더지점.
                 If config.cfgFWORK = 8 And (iFee = 1 Or iFee = 3) Then
-                    aodu.Parameters(GetText(3370386)).Value = aoev   '주문거래처
-                    aodu.Parameters(GetText(3370404)).Value = aoew  '주문번호
+                    cmd공용.Parameters(GetText(3370386)).Value = n헤더거래처   '주문거래처
+                    cmd공용.Parameters(GetText(3370404)).Value = n헤더지점  '주문번호
                 End If
                 ' A row with a record id builds a statement keyed by that id and keeps its remark
                 ' as it is.
                 If iRec > 0 Then
-                    aodu.Parameters(GetText(3370420)).Value = REMARK
+                    cmd공용.Parameters(GetText(3370420)).Value = REMARK
                     Be = GetText(3370436) & TABLE_CODE _
                                     & GetText(3370454) & iRec
                 Else '전표적요
@@ -395,23 +395,23 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
                     RC1.Decoding(REMARK)
                     RC1.TimeStamp = TimeStamp()
                     REMARK = RC1.Encoding()
-                    aodu.Parameters(GetText(3370760)).Value = REMARK
+                    cmd공용.Parameters(GetText(3370760)).Value = REMARK
                     fpS.Cells(F논리행첫줄(r), f.pos(GetText(3370776), True, True)).Text = REMARK
                     Be = GetText(3370790) & TABLE_CODE _
                                 & GetText(3370818)
                 End If
 
-                aodu.CommandText = Be
+                cmd공용.CommandText = Be
                 Try
-                    aodu.ExecuteNonQuery()
+                    cmd공용.ExecuteNonQuery()
                     If config.svFS_BALJU >= 1 Then
                         ' The first six characters of the statement tell a new-row statement from
                         ' an update. Only a new row runs the follow-up query for its id; an
                         ' existing row reuses iRec.
                         If drLEFT(Be, 6) = GetText(3371120) Then
-                            aodu.CommandText = GetText(3371136)
+                            cmd공용.CommandText = GetText(3371136)
 
-                            m전표키(r) = CInt(aodu.ExecuteScalar)
+                            m전표키(r) = CInt(cmd공용.ExecuteScalar)
                         Else
                             m전표키(r) = iRec
                         End If
@@ -436,10 +436,10 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         Try
             ' Each queued deletion uses the first element of its aDelete entry as the key.
             For r = 0 To aDelete.Count - 1
-                aodu.CommandText = GetText(3371254) & TABLE_CODE _
+                cmd공용.CommandText = GetText(3371254) & TABLE_CODE _
                                         & GetText(3371282) & aDelete.Item(r)(0)
-                Be = aodu.CommandText
-                aodu.ExecuteNonQuery()
+                Be = cmd공용.CommandText
+                cmd공용.ExecuteNonQuery()
 
             Next
         Catch EX As Exception
@@ -453,7 +453,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             Return False
         End Try
         TR.Commit()
-        aodu.Transaction = Nothing
+        cmd공용.Transaction = Nothing
 
         ' COrder receives the open connection, the grid, m전표키 and the current aDelete list. Its
         ' history record is written before Excute, and both finish before the connection is

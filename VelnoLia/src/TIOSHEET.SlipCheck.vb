@@ -146,8 +146,8 @@ Partial Public Class TIOSHEET
 
         bt상호.Enabled = False
 
-        aokb(True)                 '상호표시줄 컬럼너비조정
-        aokb(False)                '지불내역표시줄 컬럼너비조정
+        F줄폭조정(True)                 '상호표시줄 컬럼너비조정
+        F줄폭조정(False)                '지불내역표시줄 컬럼너비조정
 
         fp.EditMode = True       '2013.11.6
 
@@ -155,9 +155,9 @@ Partial Public Class TIOSHEET
         GoTo 화면셋팅
 
 압축해제스킵:
-        ' This path serves slips that are not opened as existing originals. aoig gets False, the
+        ' This path serves slips that are not opened as existing originals. F확인인쇄표시 gets False, the
         ' same value F확인인쇄설정 passes for a slip that is not confirmed.
-        aoig(False)
+        F확인인쇄표시(False)
 
 
         ' F상호칸으로 gets True only for cfgFWORK 8 with kind 1 or 3, the same case that gives product
@@ -202,7 +202,7 @@ Partial Public Class TIOSHEET
         End If
 
         Dim dr As OleDbDataReader = mCmd.ExecuteReader
-        ' With no matching row, UseBarcode stays False, so aoig still runs with False.
+        ' With no matching row, UseBarcode stays False, so F확인인쇄표시 still runs with False.
         If dr.Read() Then
 
             Dim bula As String = NullToStr(dr("Dr_BULA"))
@@ -231,7 +231,7 @@ Partial Public Class TIOSHEET
 
 
         dr.Close()
-        aoig(UseBarcode)
+        F확인인쇄표시(UseBarcode)
 
         VIP유료(False)
     End Sub

@@ -4,12 +4,12 @@ Partial Public Class TIOSHEET
     Dim aodg As Boolean
     Dim aoer As DateTime
     ''' <summary>
-    ''' In F_READ_JUN, when cfgFWORK is 8 and the slip kind is 1 or 3, aoev and aoew take IL12RQ and
+    ''' In F_READ_JUN, when cfgFWORK is 8 and the slip kind is 1 or 3, n헤더거래처 and n헤더지점 take IL12RQ and
     ''' IL15RQ from the chosen row. They are then used as the customer and branch codes for the
     ''' header labels.
     ''' </summary>
-    Dim aoev As Integer
-    Dim aoew As Integer
+    Dim n헤더거래처 As Integer
+    Dim n헤더지점 As Integer
 
     ''' <summary>
     ''' Applies the pending edit in the active row. In commission mode it writes 변경열 into the packed
@@ -145,8 +145,8 @@ Partial Public Class TIOSHEET
                 InWorkKind = n과세구분
                 mRow = i
                 If (config.cfgFWORK = 8 And (InWorkKind = 1 Or InWorkKind = 3)) Then
-                    aoev = dt.Rows(i)("IL12RQ")
-                    aoew = dt.Rows(i)("IL15RQ")
+                    n헤더거래처 = dt.Rows(i)("IL12RQ")
+                    n헤더지점 = dt.Rows(i)("IL15RQ")
                 End If
                 Exit For
             End If
@@ -199,8 +199,8 @@ Partial Public Class TIOSHEET
                     End Select
                     mRow = i
                     If (config.cfgFWORK = 8 And (InWorkKind = 1 Or InWorkKind = 3)) Then
-                        aoev = dt.Rows(i)("IL12RQ")
-                        aoew = dt.Rows(i)("IL15RQ")
+                        n헤더거래처 = dt.Rows(i)("IL12RQ")
+                        n헤더지점 = dt.Rows(i)("IL15RQ")
                     End If
                     Exit For
                 End If
@@ -308,16 +308,16 @@ Partial Public Class TIOSHEET
                 lb사원.Visible = True
             End If
             ' When cfgFWORK is 8 and the kind is 1 or 3, the labels are overwritten: customer from
-            ' aoev, branch from aoew, and the salesperson label shows the saup_name for mCust. A
+            ' n헤더거래처, branch from n헤더지점, and the salesperson label shows the saup_name for mCust. A
             ' zero code blanks its label.
             If (config.cfgFWORK = 8 And (InWorkKind = 1 Or InWorkKind = 3)) Then
-                If aoev > 0 Then
-                    lb상호.Text = util.Label_Amp_And(DBUtil.GuraeRead("cust_name", aoev, False, False))
+                If n헤더거래처 > 0 Then
+                    lb상호.Text = util.Label_Amp_And(DBUtil.GuraeRead("cust_name", n헤더거래처, False, False))
                 Else
                     lb상호.Text = ""
                 End If
-                If aoew > 0 Then
-                    lb지판.Text = DBUtil.GuraeRead("country", aoew, False, False)
+                If n헤더지점 > 0 Then
+                    lb지판.Text = DBUtil.GuraeRead("country", n헤더지점, False, False)
                 Else
                     lb지판.Text = ""
                 End If

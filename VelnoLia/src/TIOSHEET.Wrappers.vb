@@ -80,8 +80,8 @@ Partial Public Class TIOSHEET
     ''' Tidies the screen after a search: column widths of the display rows, focus on the grid.
     ''' </summary>
     Private Sub F화면정리()
-        aokb(True)
-        aokb(False)
+        F줄폭조정(True)
+        F줄폭조정(False)
         fp.Focus()
     End Sub
 
@@ -158,19 +158,19 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Confirmed-print state of the slip shown; no control of this form reflects it beyond F확인인쇄설정.
     ''' </summary>
-    Private Sub aoig(ByVal is확인 As Boolean)
+    Private Sub F확인인쇄표시(ByVal is확인 As Boolean)
     End Sub
 
     ''' <summary>
     ''' Column widths of the customer line (True) and the payment line (False) follow the grid; nothing to adjust here.
     ''' </summary>
-    Private Sub aokb(ByVal is상호줄 As Boolean)
+    Private Sub F줄폭조정(ByVal is상호줄 As Boolean)
     End Sub
 
     ''' <summary>
     ''' End of the view-mode branch of EditMode: the grid takes the focus.
     ''' </summary>
-    Private Sub aojg()
+    Private Sub F그리드포커스()
         fp.Focus()
     End Sub
 #End Region
@@ -239,13 +239,13 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' The cursor goes to the row's 품목사양, 카드값제외 or 사입점 cell; after the last of them, to the next row.
     ''' </summary>
-    Private Sub aohg(ByVal is현위치맨앞 As Boolean)
+    Private Sub F품목사양이동(ByVal is현위치맨앞 As Boolean)
         F셀편집이동(fpS.ActiveRowIndex, f.pos("품목사양", True, True))
     End Sub
-    Private Sub aohm()
+    Private Sub F카드값제외이동()
         F셀편집이동(fpS.ActiveRowIndex, f.pos("카드값제외", True, True))
     End Sub
-    Private Sub aohn()
+    Private Sub F사입점이동()
         F셀편집이동(fpS.ActiveRowIndex, f.pos("사입점", True, True))
     End Sub
     Private Sub aohj()
@@ -321,7 +321,7 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Update mode: the active cell is taken up again for editing.
     ''' </summary>
-    Private Sub aokj(ByVal nRow As Integer, ByVal nCol As Integer)
+    Private Sub F셀재편집(ByVal nRow As Integer, ByVal nCol As Integer)
         F셀편집이동(nRow, nCol)
     End Sub
 #End Region

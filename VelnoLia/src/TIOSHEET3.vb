@@ -8,7 +8,7 @@ Partial Public Class TIOSHEET
     ''' Takes the isEdit value of the last EditMode call. It is set only inside the gated block, so
     ''' a call whose gate check returns False leaves the earlier value in place.
     ''' </summary>
-    Private aody As Boolean '>>> 편집가능이면 True
+    Private is편집가능 As Boolean '>>> 편집가능이면 True
 
     ''' <summary>
     ''' Does all of its work only when the gate call with 18088 returns True; otherwise no control
@@ -26,7 +26,7 @@ Partial Public Class TIOSHEET
 
         If ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(18088) Then
 
-            aody = isEdit
+            is편집가능 = isEdit
 
             ' These three buttons are off in every call. Only the edit branch turns them back on,
             ' for some kinds, so in view mode they stay disabled.
@@ -453,14 +453,14 @@ Partial Public Class TIOSHEET
             Else
 
                 ' View mode repeats the load and recalculation steps. It skips all layout and
-                ' rights work and ends with aojg, which only this branch calls.
+                ' rights work and ends with F그리드포커스, which only this branch calls.
                 If Not is전화표시완료 Then
                     F거래처라벨표시(ParamConn)
                 End If
 
                 SCR_SUM전체재계산()
                 SumDisp(False)
-                aojg()
+                F그리드포커스()
 
             End If
 
