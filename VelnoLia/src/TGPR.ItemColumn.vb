@@ -7,7 +7,7 @@ Partial Public Class TGPR
     ''' column table anqv in order and appending each column's text, padded to that column's width.
     ''' Row values come by position from the row array in al정렬 at index정렬. Item attributes, category
     ''' names, prices and barcodes are looked up by item number through ItemUT, DBUtil and ILUTIL
-    ''' over ParamConn. While the anrd flag is set, a padded header entry for every column is also
+    ''' over ParamConn. While the is헤더기록 flag is set, a padded header entry for every column is also
     ''' collected into config.x품목란확장_헤더. The flag is cleared on return, so headers are gathered for
     ''' only the first row printed after the caller sets it.
     ''' </summary>
@@ -83,7 +83,7 @@ Partial Public Class TGPR
 
 
         ' A fresh header list is built, so headers from an earlier slip never mix with this one.
-        If anrd Then config.x품목란확장_헤더 = New ArrayList
+        If is헤더기록 Then config.x품목란확장_헤더 = New ArrayList
 
         ' Each row of anqv is one column, and rows are appended in table order. Column k holds the
         ' key (0), width (1), note (2) and caption (3). The printed line is the concatenation of
@@ -96,7 +96,7 @@ Partial Public Class TGPR
 
             ' Each header entry is {padded caption, width, note, key}. An entry is added for every
             ' table row, including rows whose key matches no Case below.
-            If anrd Then
+            If is헤더기록 Then
                 ' An empty note uses the prtASPACE pad and blanks the caption when the key
                 ' contains a comma. A non-empty note uses prtRSPACE and blanks the caption when
                 ' the key contains a plus sign. Otherwise the caption comes from 항명, falling back
@@ -246,10 +246,10 @@ Partial Public Class TGPR
 
                 Case "수량BOX"
                     If lngREC_NO > 0 Then
-                        ' anrc is set only while it is still empty, so the first box-type column
+                        ' m박스표기 is set only while it is still empty, so the first box-type column
                         ' reached on the slip decides its value. The 박스 column sets it to a
                         ' different text.
-                        If anrc = "" Then anrc = "BOX"
+                        If m박스표기 = "" Then m박스표기 = "BOX"
                         msuryang = ItemUT.ItemReadFast(ParamConn, "수량BOX", lngREC_NO)
                         ' Ea2Box receives the per-box quantity read for the item and the row
                         ' quantity. The 수량BOX소수 case below differs only by passing True as the
@@ -261,7 +261,7 @@ Partial Public Class TGPR
 
                 Case "수량BOX소수"
                     If lngREC_NO > 0 Then
-                        If anrc = "" Then anrc = "BOX"
+                        If m박스표기 = "" Then m박스표기 = "BOX"
                         msuryang = ItemUT.ItemReadFast(ParamConn, "수량BOX", lngREC_NO)
                         sss = sss & "" & util.prtASPACE(MainUt.Ea2Box(msuryang, mqty, True), mhang)
                     Else
@@ -303,7 +303,7 @@ Partial Public Class TGPR
                     End If
 
                 Case "박스"
-                    If anrc = "" Then anrc = "박스"
+                    If m박스표기 = "" Then m박스표기 = "박스"
                     ' The box count shown here is the value unpacked from slot 18 into m제품코드,
                     ' formatted with config.xxPIC박스.
                     If config.cfgFJUNINP5 = 5 Then
@@ -549,9 +549,9 @@ Partial Public Class TGPR
             End Select
         Next
 
-        ' anrd is cleared after the loop, so later rows on the slip add no header entries until
+        ' is헤더기록 is cleared after the loop, so later rows on the slip add no header entries until
         ' the caller sets it again.
-        anrd = False
+        is헤더기록 = False
 
         Return sss
 

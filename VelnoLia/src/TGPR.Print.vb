@@ -84,7 +84,7 @@ Partial Public Class TGPR
         Dim 금액단위 As Integer = cfg숫자("CONWIN_GPR", "금액단위", "")
         금액단위 = IntIF(금액단위 <= 0 Or 금액단위 > 5, 2, 금액단위)
         ' The options dialog appears only for an ordinary statement with cfgCONWIN_GPR at 0.
-        ' Cancelling it returns False before any connection is opened. anqz records whether
+        ' Cancelling it returns False before any connection is opened. m개별환경적용 records whether
         ' the dialog was accepted and is later passed on as is개별환경적용.
         If Not is입금전표 AndAlso Not is공거래표인쇄 AndAlso cfgCONWIN_GPR = 0 Then
             Dim frm As Tio거래표 = New Tio거래표
@@ -97,9 +97,9 @@ Partial Public Class TGPR
                 Me.Cursor = Cursors.Arrow
                 Return False
             End If
-            anqz = True
+            m개별환경적용 = True
         Else
-            anqz = False
+            m개별환경적용 = False
         End If
         ' Work kinds 17 and 18 with svFJIJAN set to 1 force cfgFPJAN to 0. Every other case
         ' takes the 반복출력 setting.
@@ -163,7 +163,7 @@ Partial Public Class TGPR
             Next
         End If
         ' The related-customer lookup happens only for a chosen customer on a paid
-        ' installation with svRCOMP set. Otherwise 연관거래처 stays 0 and anqx is not built from
+        ' installation with svRCOMP set. Otherwise 연관거래처 stays 0 and m거래처등록정보 is not built from
         ' it.
         Dim 연관거래처 As Integer = 0
         If mCust > 0 And (svRCOMP > 0 And VIP유료(False)) Then
@@ -172,7 +172,7 @@ Partial Public Class TGPR
         ' Twelve supplier items for the related customer are joined with CRLF into one text
         ' block. That block is passed to the printer as p지점이동공급자.
         If 연관거래처 > 0 Then
-            anqx = sv공급자대체("항목1", "", "", False, 연관거래처) & vbCrLf &
+            m거래처등록정보 = sv공급자대체("항목1", "", "", False, 연관거래처) & vbCrLf &
                 sv공급자대체("항목2", "", "", False, 연관거래처) & vbCrLf &
                 sv공급자대체("항목3", "", "", False, 연관거래처) & vbCrLf &
                 sv공급자대체("항목4", "", "", False, 연관거래처) & vbCrLf &
@@ -186,16 +186,16 @@ Partial Public Class TGPR
                 sv공급자대체("항목12", "", "", False, 연관거래처)
         End If
         ' Work kind 26 runs after the block above, so for that kind the customer's own
-        ' registration fields replace any related-customer text in anqx. Each field ends with
+        ' registration fields replace any related-customer text in m거래처등록정보. Each field ends with
         ' CRLF, including the last.
         If InWorkKind = 26 AndAlso mCust > 0 Then
-            anqx = GuraeReadFast(cn, "사업자번호", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "상호", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "사업장소재지", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "대표자성명", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "업종", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "업태", mCust, False, False) & vbCrLf
+            m거래처등록정보 = GuraeReadFast(cn, "사업자번호", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "상호", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "사업장소재지", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "대표자성명", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "업종", mCust, False, False) & vbCrLf & GuraeReadFast(cn, "업태", mCust, False, False) & vbCrLf
         End If
         s공통 = GetSupplierCaption(cn)
-        ' The sheet is emptied before filling. anqy is recreated so that it holds only this
+        ' The sheet is emptied before filling. al금액거래 is recreated so that it holds only this
         ' run's tax and discount lines.
         FpsDB.RowCount = 0
-        anqy = New ArrayList
+        al금액거래 = New ArrayList
         ' A blank statement starts with one selected sheet row already in place, before any
         ' item is written.
         If is공거래표인쇄 Then
@@ -459,11 +459,11 @@ Partial Public Class TGPR
             금액 = arr1(순번)(18)
             바코드 = arr1(순번)(19)
             적요 = drLEFT(CStr(arr2(idx)), 20).Trim()
-            ' Codes 5, 6, 11, 12, 28 and 31 that carry an amount are recorded in anqy and
+            ' Codes 5, 6, 11, 12, 28 and 31 that carry an amount are recorded in al금액거래 and
             ' marked with 품번 -1. They get a slot only when 순번뒤출력사용 is 1.
             Dim colar() As Integer = {5, 6, 11, 12, 28, 31}
             If ASCAN(colar, 코드) > -1 AndAlso 부가세 + 감액 <> 0 Then
-                anqy.Add(New Object() {코드, 거래구분, 부가세, 감액, 범위})
+                al금액거래.Add(New Object() {코드, 거래구분, 부가세, 감액, 범위})
                 품번 = -1
             End If
             ' With cfgPR_PART at 1, codes 98 and 99 are hidden by setting 품번 to 0. When
@@ -491,8 +491,8 @@ Partial Public Class TGPR
                 ' its note. For example, with 20 slots, slot 20 becomes 21.
                 If i묶음 = 페이지줄수 Then
                     If 개별.Length > 0 Or (범위.Trim().Length > 0 AndAlso cfg숫자("CONWIN_GPR", "출력물전표번호출력", "") = 1) Then
-                        FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = "성명"
-                        FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = ""
+                        FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = "성명"
+                        FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = ""
                         i묶음 = i묶음 + 1
                     End If
                 End If
@@ -512,27 +512,27 @@ Partial Public Class TGPR
                         s상품명 = KSTR2(코드, 0) & "  " & 범위
                     End If
                     앞문자수 = prtLEN(s상품명)
-                    FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = s상품명 & prtSUBS(F품목란(cn, arr1, 순번), 앞문자수 + 1, 1000)
+                    FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = s상품명 & prtSUBS(F품목란(cn, arr1, 순번), 앞문자수 + 1, 1000)
                     ' For codes 28 and 31 the linked party's 업태 goes into 성명. For other lines
                     ' with a 대분류코드, that party's business number goes into 주소.
                     If (코드 = 28 Or 코드 = 31) And 거래구분 > 0 Then
-                        FpsDB.Cells(i행, anrb.pos("성명", True, True)).Text = GuraeReadFast(cn, "업태", 거래구분, False, False)
+                        FpsDB.Cells(i행, mFpDB유틸.pos("성명", True, True)).Text = GuraeReadFast(cn, "업태", 거래구분, False, False)
                     ElseIf 대분류코드 > 0 Then
-                        FpsDB.Cells(i행, anrb.pos("주소", True, True)).Text = GuraeReadFast(cn, "사업자번호", 대분류코드, False, False)
+                        FpsDB.Cells(i행, mFpDB유틸.pos("주소", True, True)).Text = GuraeReadFast(cn, "사업자번호", 대분류코드, False, False)
                     End If
                     ' VAT mode 1 prints the combined amount with 감액 labelled as VAT. Mode 2
                     ' prints the 후공정 text instead of the sum. Any other mode prints the sum
                     ' and leaves the 수신자 slot empty.
                     Dim 부가세구분 As Decimal = cfg숫자("CONWIN_GPR", "부가세구분", "")
                     If 부가세구분 = 1 Then
-                        FpsDB.Cells(i행, anrb.pos("공급자" & PSTR(i묶음), True, True)).Text = TRG(부가세 + 감액, xxPICGUM)
-                        FpsDB.Cells(i행, anrb.pos("수신자" & PSTR(i묶음), True, True)).Text = TRG(감액, xxPICVAT) & "부가세"
+                        FpsDB.Cells(i행, mFpDB유틸.pos("공급자" & PSTR(i묶음), True, True)).Text = TRG(부가세 + 감액, xxPICGUM)
+                        FpsDB.Cells(i행, mFpDB유틸.pos("수신자" & PSTR(i묶음), True, True)).Text = TRG(감액, xxPICVAT) & "부가세"
                     ElseIf 부가세구분 = 2 Then
-                        FpsDB.Cells(i행, anrb.pos("공급자" & PSTR(i묶음), True, True)).Text = 후공정
-                        FpsDB.Cells(i행, anrb.pos("수신자" & PSTR(i묶음), True, True)).Text = TRG(감액, xxPICVAT) & "부가세"
+                        FpsDB.Cells(i행, mFpDB유틸.pos("공급자" & PSTR(i묶음), True, True)).Text = 후공정
+                        FpsDB.Cells(i행, mFpDB유틸.pos("수신자" & PSTR(i묶음), True, True)).Text = TRG(감액, xxPICVAT) & "부가세"
                     Else
-                        FpsDB.Cells(i행, anrb.pos("공급자" & PSTR(i묶음), True, True)).Text = TRG(부가세 + 감액, xxPICGUM)
-                        FpsDB.Cells(i행, anrb.pos("수신자" & PSTR(i묶음), True, True)).Text = ""
+                        FpsDB.Cells(i행, mFpDB유틸.pos("공급자" & PSTR(i묶음), True, True)).Text = TRG(부가세 + 감액, xxPICGUM)
+                        FpsDB.Cells(i행, mFpDB유틸.pos("수신자" & PSTR(i묶음), True, True)).Text = ""
                     End If
                 Else
                     ' In order mode 6, a change of group label writes a subtotal line for the
@@ -545,10 +545,10 @@ Partial Public Class TGPR
                         ' numeric fields.
                         If 전적요 Is Nothing Then 전적요 = 적요
                         If 전적요 <> 적요 Then
-                            FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 전적요
-                            FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = TRA(소계수량, xxPICEA, , -1, -1)
-                            FpsDB.Cells(i행, anrb.pos("공급가" & PSTR(i묶음), True, True)).Text = TRA(소계공급가, xxPICEA, , -1, -1)
-                            FpsDB.Cells(i행, anrb.pos("부가세" & PSTR(i묶음), True, True)).Text = TRA(소계부가세, xxPICEA, , -1, -1)
+                            FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 전적요
+                            FpsDB.Cells(i행, mFpDB유틸.pos("수량" & PSTR(i묶음), True, True)).Text = TRA(소계수량, xxPICEA, , -1, -1)
+                            FpsDB.Cells(i행, mFpDB유틸.pos("공급가" & PSTR(i묶음), True, True)).Text = TRA(소계공급가, xxPICEA, , -1, -1)
+                            FpsDB.Cells(i행, mFpDB유틸.pos("부가세" & PSTR(i묶음), True, True)).Text = TRA(소계부가세, xxPICEA, , -1, -1)
                             소계수량 = 0
                             소계공급가 = 0
                             소계부가세 = 0
@@ -564,8 +564,8 @@ Partial Public Class TGPR
                     End If
                     ' Item lines fill the text, unit, quantity, unit price, supply amount and
                     ' VAT slots, all with the slot number appended to the column name.
-                    FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = F품목란(cn, arr1, 순번)
-                    FpsDB.Cells(i행, anrb.pos("단위" & PSTR(i묶음), True, True)).Text = ItemReadFast(cn, "단위2", 품번, False, False)
+                    FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = F품목란(cn, arr1, 순번)
+                    FpsDB.Cells(i행, mFpDB유틸.pos("단위" & PSTR(i묶음), True, True)).Text = ItemReadFast(cn, "단위2", 품번, False, False)
                     환산수량 = CInt(drVAL(전금액, True))
                     ' With both grouping flags on, the quantity text is the quantity, then the
                     ' packing unit, then the converted quantity. With only 단위묶음 it is the
@@ -573,38 +573,38 @@ Partial Public Class TGPR
                     ' space and the converted quantity. Otherwise it is the quantity text
                     ' alone.
                     If 품번 > 0 And cfgGRP_DANWI = 1 And cfgGRP_BOXEA2 = 1 Then
-                        FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가.Trim() & ItemReadFast(cn, "포장단위", 품번, False, False) & drSTR(환산수량, 금액단위)
+                        FpsDB.Cells(i행, mFpDB유틸.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가.Trim() & ItemReadFast(cn, "포장단위", 품번, False, False) & drSTR(환산수량, 금액단위)
                     ElseIf 품번 > 0 And cfgGRP_DANWI = 1 Then
-                        FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가.Trim() & ItemReadFast(cn, "포장단위", 품번, False, False)
+                        FpsDB.Cells(i행, mFpDB유틸.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가.Trim() & ItemReadFast(cn, "포장단위", 품번, False, False)
                     ElseIf 품번 > 0 And cfgGRP_BOXEA2 = 1 Then
-                        FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가.Trim() & " " & drSTR(환산수량, 금액단위)
+                        FpsDB.Cells(i행, mFpDB유틸.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가.Trim() & " " & drSTR(환산수량, 금액단위)
                     Else
-                        FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가
+                        FpsDB.Cells(i행, mFpDB유틸.pos("수량" & PSTR(i묶음), True, True)).Text = 전단가
                     End If
-                    FpsDB.Cells(i행, anrb.pos("단가" & PSTR(i묶음), True, True)).Text = 단가A
-                    FpsDB.Cells(i행, anrb.pos("공급가" & PSTR(i묶음), True, True)).Text = 후공정
-                    FpsDB.Cells(i행, anrb.pos("부가세" & PSTR(i묶음), True, True)).Text = 출력바코드
+                    FpsDB.Cells(i행, mFpDB유틸.pos("단가" & PSTR(i묶음), True, True)).Text = 단가A
+                    FpsDB.Cells(i행, mFpDB유틸.pos("공급가" & PSTR(i묶음), True, True)).Text = 후공정
+                    FpsDB.Cells(i행, mFpDB유틸.pos("부가세" & PSTR(i묶음), True, True)).Text = 출력바코드
                     총수량 = 총수량 + 단가
-                    수량합 = drVAL(FpsDB.Cells(i행, anrb.pos("수량", True, True)).Text, True) + 단가
-                    공급가합 = drVAL(FpsDB.Cells(i행, anrb.pos("공급가", True, True)).Text, True) + 부가세
-                    부가세합 = drVAL(FpsDB.Cells(i행, anrb.pos("부가세", True, True)).Text, True) + 감액
-                    FpsDB.Cells(i행, anrb.pos("수량", True, True)).Text = TRA(수량합, xxPICEA, , -1, -1)
-                    FpsDB.Cells(i행, anrb.pos("공급가", True, True)).Text = TRG(공급가합, xxPICGUM)
-                    FpsDB.Cells(i행, anrb.pos("부가세", True, True)).Text = TRG(부가세합, xxPICGUM)
-                    ' When anrc is "일반", the item amount is added to the sheet row's amount
+                    수량합 = drVAL(FpsDB.Cells(i행, mFpDB유틸.pos("수량", True, True)).Text, True) + 단가
+                    공급가합 = drVAL(FpsDB.Cells(i행, mFpDB유틸.pos("공급가", True, True)).Text, True) + 부가세
+                    부가세합 = drVAL(FpsDB.Cells(i행, mFpDB유틸.pos("부가세", True, True)).Text, True) + 감액
+                    FpsDB.Cells(i행, mFpDB유틸.pos("수량", True, True)).Text = TRA(수량합, xxPICEA, , -1, -1)
+                    FpsDB.Cells(i행, mFpDB유틸.pos("공급가", True, True)).Text = TRG(공급가합, xxPICGUM)
+                    FpsDB.Cells(i행, mFpDB유틸.pos("부가세", True, True)).Text = TRG(부가세합, xxPICGUM)
+                    ' When m박스표기 is "일반", the item amount is added to the sheet row's amount
                     ' cell. For other non-empty values, Ea2Box splits 단가 by the item's 대분류
                     ' into plain and box amounts, which are added to the amount and VAT cells.
-                    If anrc <> "" Then
-                        If anrc = "일반" Then
-                            금액전표 = drVAL(FpsDB.Cells(i행, anrb.pos("금액", True, True)).Text, True) + 금액
-                            FpsDB.Cells(i행, anrb.pos("금액", True, True)).Text = TRA(금액전표, "부가구분", "전표", -1, -1)
+                    If m박스표기 <> "" Then
+                        If m박스표기 = "일반" Then
+                            금액전표 = drVAL(FpsDB.Cells(i행, mFpDB유틸.pos("금액", True, True)).Text, True) + 금액
+                            FpsDB.Cells(i행, mFpDB유틸.pos("금액", True, True)).Text = TRA(금액전표, "부가구분", "전표", -1, -1)
                         Else
                             대분류 = ItemRead("대분류", 품번, False, False)
                             Ea2Box(대분류, 단가, False, 금액일반, 금액박스, False)
-                            금액전표 = drVAL(FpsDB.Cells(i행, anrb.pos("금액", True, True)).Text, True) + 금액일반
-                            금액전표2 = drVAL(FpsDB.Cells(i행, anrb.pos("부가세", True, True)).Text, True) + 금액박스
-                            FpsDB.Cells(i행, anrb.pos("금액", True, True)).Text = TRA(금액전표, "부가구분", "전표", -1, -1)
-                            FpsDB.Cells(i행, anrb.pos("부가세", True, True)).Text = TRA(금액전표2, "부가구분", "전표", -1, -1)
+                            금액전표 = drVAL(FpsDB.Cells(i행, mFpDB유틸.pos("금액", True, True)).Text, True) + 금액일반
+                            금액전표2 = drVAL(FpsDB.Cells(i행, mFpDB유틸.pos("부가세", True, True)).Text, True) + 금액박스
+                            FpsDB.Cells(i행, mFpDB유틸.pos("금액", True, True)).Text = TRA(금액전표, "부가구분", "전표", -1, -1)
+                            FpsDB.Cells(i행, mFpDB유틸.pos("부가세", True, True)).Text = TRA(금액전표2, "부가구분", "전표", -1, -1)
                         End If
                     End If
                 End If
@@ -613,19 +613,19 @@ Partial Public Class TGPR
                 If 개별.Length > 0 Or (범위.Trim().Length > 0 AndAlso cfg숫자("CONWIN_GPR", "출력물전표번호출력", "") = 1) Then
                     i묶음 = i묶음 + 1
                     If 범위.Trim().Length > 0 AndAlso cfg숫자("CONWIN_GPR", "출력물전표번호출력", "") = 1 Then
-                        FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 범위
+                        FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 범위
                     ElseIf 개별.Length > 0 Then
-                        FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = "성명"
+                        FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = "성명"
                     End If
-                    FpsDB.Cells(i행, anrb.pos("단위" & PSTR(i묶음), True, True)).Text = ""
+                    FpsDB.Cells(i행, mFpDB유틸.pos("단위" & PSTR(i묶음), True, True)).Text = ""
                 End If
                 ' Sales-discount item codes add to 매출할인총금액 instead of rewriting the row's
                 ' quantity and supply cells.
                 If Array.IndexOf(x특수목적_매출할인품목코드, 품번) > -1 Then
                     매출할인총금액 = 매출할인총금액 + (부가세 + 감액)
                 Else
-                    FpsDB.Cells(i행, anrb.pos("수량", True, True)).Text = TRA(수량합, xxPICEA, , -1, -1)
-                    FpsDB.Cells(i행, anrb.pos("공급가", True, True)).Text = TRG(공급가합, xxPICGUM)
+                    FpsDB.Cells(i행, mFpDB유틸.pos("수량", True, True)).Text = TRA(수량합, xxPICEA, , -1, -1)
+                    FpsDB.Cells(i행, mFpDB유틸.pos("공급가", True, True)).Text = TRG(공급가합, xxPICGUM)
                 End If
             End If
         Next
@@ -636,49 +636,49 @@ Partial Public Class TGPR
             If i묶음 > 페이지줄수 Then
                 AddSlipRow(페이지수, i행, i묶음, cn, 코드, 대분류코드, 거래구분, 순서, s공통)
             End If
-            FpsDB.Cells(i행, anrb.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 전적요
-            FpsDB.Cells(i행, anrb.pos("수량" & PSTR(i묶음), True, True)).Text = TRA(소계수량, xxPICEA, , -1, -1)
-            FpsDB.Cells(i행, anrb.pos("공급가" & PSTR(i묶음), True, True)).Text = TRA(소계공급가, xxPICEA, , -1, -1)
-            FpsDB.Cells(i행, anrb.pos("부가세" & PSTR(i묶음), True, True)).Text = TRA(소계부가세, xxPICEA, , -1, -1)
+            FpsDB.Cells(i행, mFpDB유틸.pos("행" & PSTR(i묶음), True, True)).Text = "성명" & 전적요
+            FpsDB.Cells(i행, mFpDB유틸.pos("수량" & PSTR(i묶음), True, True)).Text = TRA(소계수량, xxPICEA, , -1, -1)
+            FpsDB.Cells(i행, mFpDB유틸.pos("공급가" & PSTR(i묶음), True, True)).Text = TRA(소계공급가, xxPICEA, , -1, -1)
+            FpsDB.Cells(i행, mFpDB유틸.pos("부가세" & PSTR(i묶음), True, True)).Text = TRA(소계부가세, xxPICEA, , -1, -1)
         End If
         ' Header fields go onto every sheet row once the count is final, so each page shows
         ' the same total page count, statement number, balances and 총수량.
         If Not is입금전표 AndAlso FpsDB.RowCount > 0 Then
             For idx = 0 To FpsDB.RowCount - 1
-                FpsDB.Cells(idx, anrb.pos("페이지", True, True)).Text = STRT(FpsDB.Cells(idx, anrb.pos("행페이지", True, True)).Text, "페이지폭", PSTR(페이지수))
-                FpsDB.Cells(idx, anrb.pos("페이지번호", True, True)).Text = CStr(페이지수)
-                FpsDB.Cells(idx, anrb.pos("선택", True, True)).Value = True
-                FpsDB.Cells(idx, anrb.pos("lbA거래년월", True, True)).Text = YEAR4(mDate)
-                FpsDB.Cells(idx, anrb.pos("lbA번호", True, True)).Text = CStr(mJunNo)
-                FpsDB.Cells(idx, anrb.pos("lbA계약금액", True, True)).Text = lb입금액값
-                FpsDB.Cells(idx, anrb.pos("lbA등록일", True, True)).Text = lb전잔액값
-                FpsDB.Cells(idx, anrb.pos("lbA등록자", True, True)).Text = lb잔액값
+                FpsDB.Cells(idx, mFpDB유틸.pos("페이지", True, True)).Text = STRT(FpsDB.Cells(idx, mFpDB유틸.pos("행페이지", True, True)).Text, "페이지폭", PSTR(페이지수))
+                FpsDB.Cells(idx, mFpDB유틸.pos("페이지번호", True, True)).Text = CStr(페이지수)
+                FpsDB.Cells(idx, mFpDB유틸.pos("선택", True, True)).Value = True
+                FpsDB.Cells(idx, mFpDB유틸.pos("lbA거래년월", True, True)).Text = YEAR4(mDate)
+                FpsDB.Cells(idx, mFpDB유틸.pos("lbA번호", True, True)).Text = CStr(mJunNo)
+                FpsDB.Cells(idx, mFpDB유틸.pos("lbA계약금액", True, True)).Text = lb입금액값
+                FpsDB.Cells(idx, mFpDB유틸.pos("lbA등록일", True, True)).Text = lb전잔액값
+                FpsDB.Cells(idx, mFpDB유틸.pos("lbA등록자", True, True)).Text = lb잔액값
                 ' 합계금액출력 set to 1 shows the balance label, 2 leaves the field blank, and any
                 ' other value shows the statement total.
                 Select Case cfg숫자("CONWIN_GPR", "합계금액출력", "")
                     Case 1
-                        FpsDB.Cells(idx, anrb.pos("lbA품명", True, True)).Text = lb잔액값
+                        FpsDB.Cells(idx, mFpDB유틸.pos("lbA품명", True, True)).Text = lb잔액값
                     Case 2
-                        FpsDB.Cells(idx, anrb.pos("lbA품명", True, True)).Text = ""
+                        FpsDB.Cells(idx, mFpDB유틸.pos("lbA품명", True, True)).Text = ""
                     Case Else
-                        FpsDB.Cells(idx, anrb.pos("lbA품명", True, True)).Text = TRG(총합계금액, xxPICGUM)
+                        FpsDB.Cells(idx, mFpDB유틸.pos("lbA품명", True, True)).Text = TRG(총합계금액, xxPICGUM)
                 End Select
-                FpsDB.Cells(idx, anrb.pos("lbA전잔액", True, True)).Text = TRA(총수량, xxPICEA, , -1, -1)
+                FpsDB.Cells(idx, mFpDB유틸.pos("lbA전잔액", True, True)).Text = TRA(총수량, xxPICEA, , -1, -1)
                 ' The label reads 미수금계 when the carried-over and outstanding texts are
                 ' identical, and 거래계 otherwise.
-                If FpsDB.Cells(idx, anrb.pos("거래이월", True, True)).Text = FpsDB.Cells(idx, anrb.pos("이월잔액", True, True)).Text Then
-                    FpsDB.Cells(idx, anrb.pos("구분9", True, True)).Text = "미수금계"
+                If FpsDB.Cells(idx, mFpDB유틸.pos("거래이월", True, True)).Text = FpsDB.Cells(idx, mFpDB유틸.pos("이월잔액", True, True)).Text Then
+                    FpsDB.Cells(idx, mFpDB유틸.pos("구분9", True, True)).Text = "미수금계"
                 Else
-                    FpsDB.Cells(idx, anrb.pos("구분9", True, True)).Text = "거래계"
+                    FpsDB.Cells(idx, mFpDB유틸.pos("구분9", True, True)).Text = "거래계"
                 End If
                 Dim s오늘 As Date = CTOD(mDate)
                 ' The issue date is written out as year, month and day from mDate, followed by
                 ' the weekday from YOIL.
-                FpsDB.Cells(idx, anrb.pos("발행일", True, True)).Text = s오늘.Year & "년" & s오늘.Month & "월" & s오늘.Day & "일" & YOIL(s오늘, False) & "요일"
-                FpsDB.Cells(idx, anrb.pos("매출할인(음수)", True, True)).Text = TRG(매출할인총금액, xxPICGUM)
+                FpsDB.Cells(idx, mFpDB유틸.pos("발행일", True, True)).Text = s오늘.Year & "년" & s오늘.Month & "월" & s오늘.Day & "일" & YOIL(s오늘, False) & "요일"
+                FpsDB.Cells(idx, mFpDB유틸.pos("매출할인(음수)", True, True)).Text = TRG(매출할인총금액, xxPICGUM)
                 ' For example, a total of 110,000 with discount items summing to -10,000 gives
                 ' 120,000 here.
-                FpsDB.Cells(idx, anrb.pos("매출할인제외", True, True)).Text = TRG(총합계금액 - 매출할인총금액, xxPICGUM)
+                FpsDB.Cells(idx, mFpDB유틸.pos("매출할인제외", True, True)).Text = TRG(총합계금액 - 매출할인총금액, xxPICGUM)
             Next
         End If
 
@@ -694,7 +694,7 @@ Partial Public Class TGPR
         If FpsDB.RowCount > 0 Then
             ' The work log entry is built from the first sheet row's title, customer, business
             ' number and balance cells, together with the configured output method.
-            F작업로그기록(cn, FpsDB.Cells(0, anrb.pos("거래명세서", True, True)).Text & " 상호 " & FpsDB.Cells(0, anrb.pos("lbA상호", True, True)).Text & " 사업자번호 " & FpsDB.Cells(0, anrb.pos("LBA사업자번호", True, True)).Text & " 거래이월 " & FpsDB.Cells(0, anrb.pos("거래이월", True, True)).Text & " 거래계 " & FpsDB.Cells(0, anrb.pos("lbA거래계", True, True)).Text.Trim() & " 이월잔액 " & FpsDB.Cells(0, anrb.pos("lbA이월잔액", True, True)).Text.Trim(), a거래표출력방법(CInt(cfg숫자("CONWIN_GPR", "출력방법", ""))) & "거래명세서발행", False, "", 0)
+            F작업로그기록(cn, FpsDB.Cells(0, mFpDB유틸.pos("거래명세서", True, True)).Text & " 상호 " & FpsDB.Cells(0, mFpDB유틸.pos("lbA상호", True, True)).Text & " 사업자번호 " & FpsDB.Cells(0, mFpDB유틸.pos("LBA사업자번호", True, True)).Text & " 거래이월 " & FpsDB.Cells(0, mFpDB유틸.pos("거래이월", True, True)).Text & " 거래계 " & FpsDB.Cells(0, mFpDB유틸.pos("lbA거래계", True, True)).Text.Trim() & " 이월잔액 " & FpsDB.Cells(0, mFpDB유틸.pos("lbA이월잔액", True, True)).Text.Trim(), a거래표출력방법(CInt(cfg숫자("CONWIN_GPR", "출력방법", ""))) & "거래명세서발행", False, "", 0)
         End If
         ' The connection closes here. The fax checks below use only the sheet and the
         ' configuration.
@@ -712,17 +712,17 @@ Partial Public Class TGPR
         ' The recipient name, history key, fax number and 거래처이메일 text are taken from the first
         ' sheet row only.
         If FpsDB.RowCount > 0 Then
-            mcust상호 = FpsDB.Cells(0, anrb.pos("lbA상호", True, True)).Text
-            mCustKi = CInt(drVAL(FpsDB.Cells(0, anrb.pos("이력키", True, True)).Text, True))
-            mcust팩스 = FpsDB.Cells(0, anrb.pos("거래처팩스", True, True)).Text
-            mcust휴대폰 = FpsDB.Cells(0, anrb.pos("거래처이메일", True, True)).Text
+            mcust상호 = FpsDB.Cells(0, mFpDB유틸.pos("lbA상호", True, True)).Text
+            mCustKi = CInt(drVAL(FpsDB.Cells(0, mFpDB유틸.pos("이력키", True, True)).Text, True))
+            mcust팩스 = FpsDB.Cells(0, mFpDB유틸.pos("거래처팩스", True, True)).Text
+            mcust휴대폰 = FpsDB.Cells(0, mFpDB유틸.pos("거래처이메일", True, True)).Text
         End If
         If 팩스환경충족 Then
             If 팩스실행 Then
                 ' Every other sheet row must have the same history key as the first one. A
                 ' mixed sheet stops the run with False and prints nothing.
                 For idx = 1 To FpsDB.RowCount - 1
-                    If mCustKi <> drVAL(FpsDB.Cells(idx, anrb.pos("이력키", True, True)).Text, True) Then
+                    If mCustKi <> drVAL(FpsDB.Cells(idx, mFpDB유틸.pos("이력키", True, True)).Text, True) Then
                         MsgBox("거래처가 다른 거래명세표가 포함되어 있습니다", MsgBoxStyle.Critical, "주의")
                         팩스실행 = False
                         Me.Cursor = Cursors.Arrow
@@ -748,11 +748,11 @@ Partial Public Class TGPR
         ' compares the unreduced GPR_PageLine() value with 48, not the reduced 페이지줄수.
         Dim 출력 As New C거래명세표
         출력.is입금전표 = is입금전표
-        출력.fDB = anrb
+        출력.fDB = mFpDB유틸
         출력.FpsDB = FpsDB
-        출력.p지점이동공급자 = anqx
+        출력.p지점이동공급자 = m거래처등록정보
         출력.is확인인쇄 = is확인인쇄
-        출력.is개별환경적용 = anqz
+        출력.is개별환경적용 = m개별환경적용
         출력.p상호 = mcust상호
         출력.p팩스 = mcust팩스
         출력.p휴대폰 = mcust휴대폰
@@ -760,7 +760,7 @@ Partial Public Class TGPR
         출력.is팩스환경충족 = 팩스환경충족
         출력.is공거래표인쇄 = is공거래표인쇄
         출력.p문서명 = "거래명세서"
-        출력.p대표비고1_삭제용 = anra
+        출력.p대표비고1_삭제용 = m대표비고1삭제용
         출력.라인48 = BooIF(GPR_PageLine() = 48, True, False)
         출력.f전표 = f
         출력.FpS전표 = FpS전표

@@ -98,19 +98,19 @@ Partial Public Class TGPR
     ''' a날짜서명항목 holds the date/signature entries.
     ''' </summary>
     Dim a날짜서명항목(,) As Object
-    Dim anqx As String = ""
-    Dim anqz As Boolean = False
-    Dim anra As String = "", anrc As String = "", anrd As Boolean = True
+    Dim m거래처등록정보 As String = ""
+    Dim m개별환경적용 As Boolean = False
+    Dim m대표비고1삭제용 As String = "", m박스표기 As String = "", is헤더기록 As Boolean = True
     ''' <summary>
     ''' Builds the field helper over FpDB, registers the named fields and the numbered line fields,
     ''' and then rebuilds anqv from the item-column layout and a날짜서명항목 from the date/signature
     ''' layout, both read from the configuration with built-in defaults. A fresh fp유틸 replaces
-    ''' anrb on every call, so earlier field definitions are never reused.
+    ''' mFpDB유틸 on every call, so earlier field definitions are never reused.
     ''' </summary>
     Private Sub FORM_거래명세표_판매_DEFINE()
-        anrb = New fp유틸(Me.FpDB)
+        mFpDB유틸 = New fp유틸(Me.FpDB)
 
-        With anrb
+        With mFpDB유틸
             '아래 순서대로 ABC순서로 지정해야 한다.
             .spFIELD = {
                {"SALE상단1", "", ""}, {"SALE상단2", "", ""}, {"SALE상단3", "", ""}, {"SALE상단4", "", ""}, {"SALE상단5", "", ""}, {"SALE상단6", "", ""}, {"SALE상단7", "", ""}, {"SALE상단8", "", ""}, {"SALE상단9", "", ""}, {"SALE상단0", "", ""},

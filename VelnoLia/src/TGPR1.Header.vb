@@ -11,7 +11,7 @@ Partial Public Class TGPR
     ''' aKind, and aSawon, and returns it. In each row of a날짜서명항목, column 0 is compared with keys and
     ''' column 1 goes through CInt. That number is the width passed to util.prtASPACE or the count
     ''' passed to util.REPL, so a column 1 that is not numeric throws. As side effects the function
-    ''' also sets anra and writes util.cfg settings.
+    ''' also sets m대표비고1삭제용 and writes util.cfg settings.
     ''' </summary>
     Private Function F머리줄만들기(ByVal aNo As Integer, _
                        ByVal aKind As Integer, _
@@ -119,11 +119,11 @@ Partial Public Class TGPR
                 Case config.SaName(StrRes.Text(3328550))
                     ls출력 &= util.prtASPACE(lb사원, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328558))
                 Case StrRes.Text(3328564)
-                    ' Besides being printed, the padded p대표비고1 is trimmed and stored in anra. anra
+                    ' Besides being printed, the padded p대표비고1 is trimmed and stored in m대표비고1삭제용. m대표비고1삭제용
                     ' therefore ends up holding the value from the last such row in the layout,
                     ' and it is left unchanged when the layout has no such row.
                     ls출력 = ls출력 & StrRes.Text(3328578) & util.prtASPACE(p대표비고1, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328584))
-                    anra = util.prtASPACE(p대표비고1, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328590)).Trim()
+                    m대표비고1삭제용 = util.prtASPACE(p대표비고1, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328590)).Trim()
                 Case StrRes.Text(3328596)
                     ls출력 = ls출력 & StrRes.Text(3328610) & util.prtASPACE(p대표비고2, CInt(a날짜서명항목(i, 1)), StrRes.Text(3328616))
                 Case StrRes.Text(3328622)

@@ -17,9 +17,9 @@ Partial Public Class TGPR
 	''' Each element is indexed 0 to 4: the code passed to MainUt.KSTR2, the key for
 	''' DBUtil.GuraeRead, two amounts that are summed, and a text string.
 	''' </summary>
-	Private anqy As System.Collections.ArrayList
+	Private al금액거래 As System.Collections.ArrayList
 	
-	Private anrb As fp유틸
+	Private mFpDB유틸 As fp유틸
 	
 	''' <summary>
 	''' b is set to 1 on entry and then passed on to F머리줄만들기; a is used only for the GuraeReadFast
@@ -49,13 +49,13 @@ Partial Public Class TGPR
 			FpsDB.RowCount = FpsDB.RowCount + 1
 			rowno = FpsDB.RowCount - 1
 			
-			FpsDB.Cells(rowno, anrb.pos("V", True, True)).Value = True
-			FpsDB.Cells(rowno, anrb.pos("날짜", True, True)).Text = mDate
-			FpsDB.Cells(rowno, anrb.pos("전표", True, True)).Text = CStr(mJunNo)
-			FpsDB.Cells(rowno, anrb.pos("내역", True, True)).Text = "계정"
+			FpsDB.Cells(rowno, mFpDB유틸.pos("V", True, True)).Value = True
+			FpsDB.Cells(rowno, mFpDB유틸.pos("날짜", True, True)).Text = mDate
+			FpsDB.Cells(rowno, mFpDB유틸.pos("전표", True, True)).Text = CStr(mJunNo)
+			FpsDB.Cells(rowno, mFpDB유틸.pos("내역", True, True)).Text = "계정"
 			
 			dd = util.CTOD(mDate)
-			FpsDB.Cells(rowno, anrb.pos("요일", True, True)).Text = CStr(dd.Year) & "/" & CStr(dd.Month) & "/" & CStr(dd.Day) & "/" & util.YOIL(dd, False) & ""
+			FpsDB.Cells(rowno, mFpDB유틸.pos("요일", True, True)).Text = CStr(dd.Year) & "/" & CStr(dd.Month) & "/" & CStr(dd.Day) & "/" & util.YOIL(dd, False) & ""
 			
 			
 			' es decides whether jj or nQty is used as the lookup key below.
@@ -67,30 +67,30 @@ Partial Public Class TGPR
 			If es = 22 Or es = 23 Or es = 28 Or es = 31 Then
 				
 				If jj > 0 Then
-                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD", jj, False, False))
-					FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD1", jj, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD2", jj, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD3", jj, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD4", jj, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD5", jj, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD", jj, False, False))
+					FpsDB.Cells(rowno, mFpDB유틸.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD1", jj, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD2", jj, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("거", True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("거", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD3", jj, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("래", True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("래", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD4", jj, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("처", True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("처", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD5", jj, False, False))
 				End If
 			Else
 				If nQty > 0 Then
-                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD1", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD2", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("거", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD3", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("래", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD4", nQty, False, False))
-                    FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("처", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD5", nQty, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("거", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD", nQty, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("래", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD1", nQty, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("처", True, True)).Text = CStr(DBUtil.GuraeReadFast(a, "HFVADD2", nQty, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("거", True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("거", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD3", nQty, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("래", True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("래", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD4", nQty, False, False))
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("처", True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("처", True, True)).Text & " " & CStr(DBUtil.GuraeReadFast(a, "HFVADD5", nQty, False, False))
                 End If
 			End If
 			
-            FpsDB.Cells(rowno, anrb.pos("계", True, True)).Text = lb입금액값
-            FpsDB.Cells(rowno, anrb.pos("전", True, True)).Text = lb전잔액값
-            FpsDB.Cells(rowno, anrb.pos("잔", True, True)).Text = lb잔액값
+            FpsDB.Cells(rowno, mFpDB유틸.pos("계", True, True)).Text = lb입금액값
+            FpsDB.Cells(rowno, mFpDB유틸.pos("전", True, True)).Text = lb전잔액값
+            FpsDB.Cells(rowno, mFpDB유틸.pos("잔", True, True)).Text = lb잔액값
             ' ni is never assigned, so F머리줄만들기 receives 0 for it.
-            FpsDB.Cells(rowno, anrb.pos("금", True, True)).Text = F머리줄만들기(b, es, nQty, jj, ni)
-            FpsDB.Cells(rowno, anrb.pos("액", True, True)).Text = util.STRT(FpsDB.Cells(rowno, anrb.pos("액", True, True)).Text, "", "계정" & util.PSTR(1))
+            FpsDB.Cells(rowno, mFpDB유틸.pos("금", True, True)).Text = F머리줄만들기(b, es, nQty, jj, ni)
+            FpsDB.Cells(rowno, mFpDB유틸.pos("액", True, True)).Text = util.STRT(FpsDB.Cells(rowno, mFpDB유틸.pos("액", True, True)).Text, "", "계정" & util.PSTR(1))
 			
 			' hFlag is true when any anqv row gives util.drAT a positive result, and only then is
 			' each item's text astr added to its 액 column.
@@ -102,15 +102,15 @@ Partial Public Class TGPR
 				End If
 			Next 
 			
-			For i = 0 To anqy.Count - 1
+			For i = 0 To al금액거래.Count - 1
 				
 				' With Option Strict Off these late-bound elements are converted implicitly, so a
 				' non-numeric entry throws here.
-				es = anqy(i)(0)
-				jj = anqy(i)(1)
-                nChulGum = anqy(i)(2)
-				nAddGum = anqy(i)(3)
-                astr = anqy(i)(4)
+				es = al금액거래(i)(0)
+				jj = al금액거래(i)(1)
+                nChulGum = al금액거래(i)(2)
+				nAddGum = al금액거래(i)(3)
+                astr = al금액거래(i)(4)
 				
 				
                 If jj > 0 Then
@@ -118,25 +118,25 @@ Partial Public Class TGPR
                 Else
                     gname = ""
                 End If
-                FpsDB.Cells(rowno, anrb.pos("액" & "" & CStr(i + 1), True, True)).Text = "" & MainUt.KSTR2(es, 0D) & "" & gname & "" & util.StrIF(hFlag, astr, "")
+                FpsDB.Cells(rowno, mFpDB유틸.pos("액" & "" & CStr(i + 1), True, True)).Text = "" & MainUt.KSTR2(es, 0D) & "" & gname & "" & util.StrIF(hFlag, astr, "")
 
                 ' When cfgGITEM_EXT is 1, the item total is appended to the column named only by
                 ' its number.
                 If config.cfgGITEM_EXT = 1 Then
-                    FpsDB.Cells(rowno, anrb.pos("" & CStr(i + 1), True, True)).Text = FpsDB.Cells(rowno, anrb.pos("" & CStr(i + 1), True, True)).Text & "" & util.TRA(nChulGum + nAddGum, config.xxPICGUM, "", -1, -1).Trim
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("" & CStr(i + 1), True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("" & CStr(i + 1), True, True)).Text & "" & util.TRA(nChulGum + nAddGum, config.xxPICGUM, "", -1, -1).Trim
                 End If
 
                 ' The amount is nChulGum + nAddGum, formatted with config.xxPICGUM; 1000 and 500
                 ' give 1500.
-                FpsDB.Cells(rowno, anrb.pos("잔" & "" & CStr(i + 1), True, True)).Text = util.TRA(nChulGum + nAddGum, config.xxPICGUM, "", -1, -1)
+                FpsDB.Cells(rowno, mFpDB유틸.pos("잔" & "" & CStr(i + 1), True, True)).Text = util.TRA(nChulGum + nAddGum, config.xxPICGUM, "", -1, -1)
 				
 				' A single item with no name and no text adds nothing; otherwise the summaries
 				' build up in the 주 column, one per item.
-				If gname.Trim <> "" Or astr.Trim <> "" Or anqy.Count > 1 Then
+				If gname.Trim <> "" Or astr.Trim <> "" Or al금액거래.Count > 1 Then
 					If util.drAT("", gname, False) > 0 Then
 						astr = util.STRT(astr, "", "")
 					End If
-                    FpsDB.Cells(rowno, anrb.pos("주", True, True)).Text = FpsDB.Cells(rowno, anrb.pos("주", True, True)).Text & "" & MainUt.KSTR2(es, 0D) & "" & (gname & "" & astr).Trim & "" & util.TRA(nChulGum + nAddGum, config.xxPICGUM, "", -1, -1).Trim & ""
+                    FpsDB.Cells(rowno, mFpDB유틸.pos("주", True, True)).Text = FpsDB.Cells(rowno, mFpDB유틸.pos("주", True, True)).Text & "" & MainUt.KSTR2(es, 0D) & "" & (gname & "" & astr).Trim & "" & util.TRA(nChulGum + nAddGum, config.xxPICGUM, "", -1, -1).Trim & ""
 				End If
 			Next 
 		End If
