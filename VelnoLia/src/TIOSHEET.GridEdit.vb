@@ -86,25 +86,25 @@ Partial Public Class TIOSHEET
                 End If
 
             ElseIf mCurCol = f.pos(MONEY, True, True) Then
-                aogz()
+                MONEY셀엔터()
             ElseIf mCurCol = f.pos(JINE, True, True) Then
-                aogy()
+                JINE셀엔터()
             ElseIf mCurCol = f.pos(NABG, True, True) Then
-                aoha()
+                NABG셀엔터()
             ElseIf mCurCol = f.pos(VANDIS, True, True) Then
-                aohb()
+                VANDIS셀엔터()
             ElseIf mCurCol = f.pos(SUNIQ, True, True) Then
-                aohd()
+                SUNIQ셀엔터()
             ElseIf mCurCol = f.pos(DCGUM, True, True) Then
-                aohf()
+                DCGUM셀엔터()
             ElseIf mCurCol = f.pos(VAT, True, True) Then
-                aohi()
+                VAT셀엔터()
             ElseIf mCurCol = f.pos(SANRAY, True, True) Then
-                aohl()
+                SANRAY셀엔터()
             ElseIf mCurCol = f.pos(SACONNO, True, True) Then
-                aohr()
+                SACONNO셀엔터()
             ElseIf mCurCol = f.pos(SAINNO, True, True) Then
-                aohp()
+                SAINNO셀엔터()
             End If
 
         End If
@@ -216,20 +216,20 @@ Partial Public Class TIOSHEET
             Case f.pos(GESAN, True, True)
 
                 If fpS.Cells(row, f.pos(MIDUNG, True, True)).Locked = False Then
-                    Call aogv()
+                    Call GESAN셀이탈()
                 End If
             Case f.pos(JINE, True, True)
                 If fpS.Cells(row, f.pos(JINE, True, True)).Locked = False Then F행금액계산()
             Case f.pos(SANRAY, True, True)
-                If fpS.Cells(row, f.pos(SANRAY, True, True)).Locked = False Then aohc()
+                If fpS.Cells(row, f.pos(SANRAY, True, True)).Locked = False Then SANRAY셀이탈()
             Case f.pos(MAEOUT, True, True)
-                If fpS.Cells(row, f.pos(MAUP, True, True)).Locked = False Then aohe()
+                If fpS.Cells(row, f.pos(MAUP, True, True)).Locked = False Then MAEOUT셀이탈()
             Case f.pos(VAT, True, True)
-                If fpS.Cells(row, f.pos(VAT, True, True)).Locked = False Then aohh()
+                If fpS.Cells(row, f.pos(VAT, True, True)).Locked = False Then VAT셀이탈()
             Case f.pos(NABG, True, True)
-                If fpS.Cells(row, f.pos(NABG, True, True)).Locked = False Then aohk()
+                If fpS.Cells(row, f.pos(NABG, True, True)).Locked = False Then NABG셀이탈()
             Case f.pos(SAINNO, True, True)
-                If aodt = True And fpS.Cells(row, f.pos(SAINNO, True, True)).Locked = False Then aohq()
+                If aodt = True And fpS.Cells(row, f.pos(SAINNO, True, True)).Locked = False Then SAINNO셀이탈()
             Case Else : GF_DISP(row, True, True)
         End Select
     End Sub

@@ -12,13 +12,13 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     Private is셋트판매처리 As Boolean
 
     ''' <summary>
-    ''' aogz passes this to OilUtil.s7n39윈텍, while F행금액계산 passes an empty string.
+    ''' MONEY셀엔터 passes this to OilUtil.s7n39윈텍, while F행금액계산 passes an empty string.
     ''' </summary>
     Private aoeb As String
     ''' <summary>
     ''' Recalculates the active row: reads its cells, applies the active special trade's conversion,
     ''' gets amounts from ILUTIL.make금액부가세 and writes them back formatted, then runs the stock,
-    ''' commission and set-sale steps; aoha calls it before choosing the next column.
+    ''' commission and set-sale steps; NABG셀엔터 calls it before choosing the next column.
     ''' </summary>
     Private Sub F행금액계산()
 
@@ -195,7 +195,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
 
     End Sub
     ''' <summary>
-    ''' Holds the row's 품목사양 text, which aogy stores when cfgFWORK is 38.
+    ''' Holds the row's 품목사양 text, which JINE셀엔터 stores when cfgFWORK is 38.
     ''' </summary>
     Private aoec As String
 
@@ -203,7 +203,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     ''' When 품목번호 is 0 it hands off to GoNextRow; otherwise it writes the code text back unchanged
     ''' and refreshes the row display.
     ''' </summary>
-    Private Sub aogx()
+    Private Sub F품목코드재표시()
         Dim mRow As Integer
         mRow = fpS.ActiveRowIndex
 
@@ -219,13 +219,13 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         End If
     End Sub
     ''' <summary>
-    ''' mRow is captured before aogx runs; if aogx handed off to GoNextRow (품목번호 0), no column is
+    ''' mRow is captured before F품목코드재표시 runs; if F품목코드재표시 handed off to GoNextRow (품목번호 0), no column is
     ''' chosen here.
     ''' </summary>
-    Private Sub aogy()
+    Private Sub JINE셀엔터()
         Dim mRow As Integer
         mRow = fpS.ActiveRowIndex
-        Call aogx()
+        Call F품목코드재표시()
         If (fpS.Cells(mRow, f.pos("품목번호", True, True)).Value = 0) Then Exit Sub
         ' In work mode 38 the spec text is saved and input always goes to 수량.
         If config.cfgFWORK = 38 Then
@@ -248,24 +248,24 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             Call F사입점이동()
 
         Else
-            Call aohj()
+            Call F다음행이동()
 
         End If
 
     End Sub
     ''' <summary>
-    ''' Holds the row's 품목사양 text, which aohb stores when cfgFWORK is 38.
+    ''' Holds the row's 품목사양 text, which VANDIS셀엔터 stores when cfgFWORK is 38.
     ''' </summary>
     Private aoed As String
     ''' <summary>
-    ''' When aogv returns True it goes to an empty row; otherwise it fills in the quantity and runs
+    ''' When GESAN셀이탈 returns True it goes to an empty row; otherwise it fills in the quantity and runs
     ''' the trade-39 conversion before moving on.
     ''' </summary>
-    Private Sub aogz()
+    Private Sub MONEY셀엔터()
         Dim mRow As Integer, mQty As Decimal, mDqty As Decimal
         mRow = fpS.ActiveRowIndex
         Dim mGO As Boolean = False
-        mGO = aogv()
+        mGO = GESAN셀이탈()
         If mGO Then
             Call GoEmptyRow(-1)
         Else
@@ -288,9 +288,9 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     End Sub
     ''' <summary>
     ''' Recalculates the row through F행금액계산, then picks the next input column with the same fallback
-    ''' chain as aogy.
+    ''' chain as JINE셀엔터.
     ''' </summary>
-    Private Sub aoha()
+    Private Sub NABG셀엔터()
         Dim mRow As Integer
         mRow = fpS.ActiveRowIndex
         Call F행금액계산()
@@ -311,7 +311,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
             Call F사입점이동()
 
         Else
-            Call aohj()
+            Call F다음행이동()
 
         End If
     End Sub
@@ -319,7 +319,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
     ''' Refreshes the row display and moves to 수량, then 단가, or calls F품목사양이동 when F셀잠김 returns True for
     ''' both.
     ''' </summary>
-    Private Sub aohb()
+    Private Sub VANDIS셀엔터()
         Dim mRow, mComp As Integer
         mRow = fpS.ActiveRowIndex
         mComp = CInt(fpS.Cells(mRow, f.pos("품목", True, True)).Value)

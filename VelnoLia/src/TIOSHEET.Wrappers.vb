@@ -248,14 +248,14 @@ Partial Public Class TIOSHEET
     Private Sub F사입점이동()
         F셀편집이동(fpS.ActiveRowIndex, f.pos("사입점", True, True))
     End Sub
-    Private Sub aohj()
+    Private Sub F다음행이동()
         GoNextRow(False, False)
     End Sub
 
     ''' <summary>
     ''' Leaving the GESAN column: the row is redrawn; True when the row has no item yet (the caller then goes to an empty row).
     ''' </summary>
-    Private Function aogv() As Boolean
+    Private Function GESAN셀이탈() As Boolean
         Dim mRow As Integer = fpS.ActiveRowIndex
         If mRow < 0 Then Return True
         GF_DISP(mRow, True, True)
@@ -265,19 +265,19 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Leaving the SANRAY, MAEOUT, VAT, NABG or SAINNO cell: the row and the totals are recalculated.
     ''' </summary>
-    Private Sub aohc()
+    Private Sub SANRAY셀이탈()
         F행재계산()
     End Sub
-    Private Sub aohe()
+    Private Sub MAEOUT셀이탈()
         F행재계산()
     End Sub
-    Private Sub aohh()
+    Private Sub VAT셀이탈()
         F행재계산()
     End Sub
-    Private Sub aohk()
+    Private Sub NABG셀이탈()
         F행재계산()
     End Sub
-    Private Sub aohq()
+    Private Sub SAINNO셀이탈()
         F행재계산()
     End Sub
     Private Sub F행재계산()
@@ -290,23 +290,23 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' Enter on SUNIQ, DCGUM, VAT, SANRAY, SAINNO or SACONNO: the cell's leave routine, then the next cell.
     ''' </summary>
-    Private Sub aohd()
+    Private Sub SUNIQ셀엔터()
         F행재계산() : Go다음셀이동(False)
     End Sub
-    Private Sub aohf()
+    Private Sub DCGUM셀엔터()
         F행재계산() : Go다음셀이동(False)
     End Sub
-    Private Sub aohi()
-        aohh() : Go다음셀이동(False)
+    Private Sub VAT셀엔터()
+        VAT셀이탈() : Go다음셀이동(False)
     End Sub
-    Private Sub aohl()
-        aohc() : Go다음셀이동(False)
+    Private Sub SANRAY셀엔터()
+        SANRAY셀이탈() : Go다음셀이동(False)
     End Sub
-    Private Sub aohp()
-        If aodt Then aohq()
+    Private Sub SAINNO셀엔터()
+        If aodt Then SAINNO셀이탈()
         Go다음셀이동(False)
     End Sub
-    Private Sub aohr()
+    Private Sub SACONNO셀엔터()
         F행재계산() : Go다음셀이동(False)
     End Sub
 
