@@ -352,7 +352,7 @@ Partial Public Class TIOSHEET
             Call F셀편집이동(iRow, f.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3351570), True, True))
             Exit Sub
         End If
-        If aodt = True Then Exit Sub
+        If is사원수수료입력 = True Then Exit Sub
 
         ' The staff label text and the mSa number are copied only into rows whose item code is 0,
         ' and only when mSa is positive.

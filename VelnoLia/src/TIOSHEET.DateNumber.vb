@@ -17,7 +17,7 @@ Partial Public Class TIOSHEET
     ''' Steps run in order and later ones can overwrite earlier ones, so the labels set for slip
     ''' types 7 and 8 win over the common ones set first.
     ''' </summary>
-    Private Sub aogg()
+    Private Sub F입력구분라벨설정()
         Dim 설정문자열 As String
         Dim 항목() As String
         fpS.Columns.Get(f.pos(31078, True, True)).Label = config.SaName(31086)
@@ -37,15 +37,15 @@ Partial Public Class TIOSHEET
                 '견적서 단가 숨김
             End If
         End If
-        ' These two columns follow the two predicates each time aogg runs, so a change of slip
+        ' These two columns follow the two predicates each time F입력구분라벨설정 runs, so a change of slip
         ' type can show or hide them.
         fpS.Columns(f.pos(31816, True, True)).Visible = is입출고창고용거래()
         fpS.Columns(f.pos(31874, True, True)).Visible = is로트관리()
 
         ' `And` does not short-circuit, so MainUt.F특수업종(5) is always called. Example: a setting of
         ' 1, InWorkKind 3 and F특수업종 true gives True; InWorkKind 2 gives False whatever the rest.
-        aodt = config.cfg사원수수료입력 >= 1 And util.ASCAN(New Integer() {1, 3, 19, 22}, InWorkKind) > -1 And MainUt.F특수업종(5)
-        If aodt Then
+        is사원수수료입력 = config.cfg사원수수료입력 >= 1 And util.ASCAN(New Integer() {1, 3, 19, 22}, InWorkKind) > -1 And MainUt.F특수업종(5)
+        If is사원수수료입력 Then
             fpS.Columns.Get(f.pos(32542, True, True)).Label = systemOK(32550)
             fpS.Columns(f.pos(32574, True, True)).HorizontalAlignment = CellHorizontalAlignment.Right   '오른쪽 정렬 
             fpS.Columns(f.pos(32586, True, True)).Visible = True '수수료양식.

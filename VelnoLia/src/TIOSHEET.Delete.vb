@@ -311,10 +311,10 @@ Partial Public Class TIOSHEET
 		End If
 
 
-		' dt is one shared buffer; Clone puts a separate array for each row into aoff, so later
+		' dt is one shared buffer; Clone puts a separate array for each row into al되돌리기행, so later
 		' rows do not overwrite earlier ones.
 		ReDim dt(fpS.ColumnCount - 1)
-		aoff = New ArrayList
+		al되돌리기행 = New ArrayList
 		Dim h As Integer
 		Dim aa2 As Integer = bbRow
 		Dim aa5 As Integer = eRow
@@ -327,7 +327,7 @@ Partial Public Class TIOSHEET
 			For aa22 = 0 To fpS.ColumnCount - 1
 				dt(aa22) = fpS.Cells(F논리행첫줄(h), aa22).Value
 			Next
-			aoff.Add(dt.Clone)
+			al되돌리기행.Add(dt.Clone)
 			bt되돌리기.Visible = True
 
 		Next

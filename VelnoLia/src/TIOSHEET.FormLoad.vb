@@ -40,7 +40,7 @@ Partial Public Class TIOSHEET
     ''' <summary>
     ''' A new empty list is made on each FormLoad.
     ''' </summary>
-    Private aoff As ArrayList
+    Private al되돌리기행 As ArrayList
     ''' <summary>
     ''' Result of OilUtil.F단위컬럼양식읽기, read once during FormLoad.
     ''' </summary>
@@ -109,7 +109,7 @@ Partial Public Class TIOSHEET
                 ctm기타직원용.Visible = False
                 ctm경영박사온라인주문서_직원용.Visible = False
             End If
-            aoff = New ArrayList
+            al되돌리기행 = New ArrayList
             bt되돌리기.Visible = False
 
             ' Starts Timer1 before the slip is loaded, so its ticks can arrive while the rest of
@@ -347,7 +347,7 @@ Partial Public Class TIOSHEET
     ''' isFormLoad is True and is빈전표초기화중 is False. It clears the slip state, turns the customer, staff
     ''' and branch fields back into empty labels with their buttons disabled, and resets the totals.
     ''' It then rebuilds an empty grid of m라인증가수 rows, recomputes the sums and switches edit mode on
-    ''' ptConn. Finally it focuses bt신규 and calls aogg.
+    ''' ptConn. Finally it focuses bt신규 and calls F입력구분라벨설정.
     ''' </summary>
     Private Sub F빈전표초기화(ptConn As OleDbConnection, Optional ptMsgStart As Boolean = False)
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(17848) Then
@@ -400,7 +400,7 @@ Partial Public Class TIOSHEET
             EditMode(ptConn, False, False)
             bt신규.Focus()
 
-            aogg()
+            F입력구분라벨설정()
         End If
     End Sub
 

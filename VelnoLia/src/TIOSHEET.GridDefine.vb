@@ -108,10 +108,10 @@ Partial Public Class TIOSHEET
         ' This runs after the range hide above, so 출고처코드 is visible exactly when cfgFJUNINP17 is 3
         ' or more, even if it lies inside that hidden range.
         fpS.Columns(f.pos("출고처코드", True, True)).Visible = config.cfgFJUNINP17 >= 3
-        ' Both colours are read before ActiveSkin is assigned below, so aodk and aodl hold row 0's
+        ' Both colours are read before ActiveSkin is assigned below, so c첫행배경 and c둘째행배경 hold row 0's
         ' and row 1's column-1 colours from before the skin is applied.
-        aodk = fpS.Cells(0, 1).BackColor
-        aodl = fpS.Cells(1, 1).BackColor
+        c첫행배경 = fpS.Cells(0, 1).BackColor
+        c둘째행배경 = fpS.Cells(1, 1).BackColor
         ' A cfgFCOLOR of 0 gives the gray theme with BlackSkin. Any other value uses YellowSkin
         ' and the configured background colour.
         If config.cfgFCOLOR = 0 Then
@@ -210,8 +210,8 @@ Partial Public Class TIOSHEET
         lb전화.BackColor = Me.BackColor
         lb주소.BackColor = Me.BackColor
     End Sub
-    Private aodk As Color
-    Private aodl As Color
+    Private c첫행배경 As Color
+    Private c둘째행배경 As Color
     ''' <summary>
     ''' Returns False without a dialog when the active row's text is "삭제", or when the text is
     ''' non-empty and 이관류 is outside {1, 3, 19, 22, 98, 99}. Otherwise it loads a LOT_seek and opens

@@ -206,7 +206,7 @@ Partial Public Class TIOSHEET
 
     ''' <summary>
     ''' Each column's routine runs only if the cell it checks is unlocked. GESAN checks the MIDUNG
-    ''' cell, MAEOUT checks MAUP, and SAINNO also requires aodt. Every other column redraws the row
+    ''' cell, MAEOUT checks MAUP, and SAINNO also requires is사원수수료입력. Every other column redraws the row
     ''' through GF_DISP.
     ''' </summary>
     Private Sub ProcessCellLeave(ByVal row As Int32, ByVal col As Int32)
@@ -229,7 +229,7 @@ Partial Public Class TIOSHEET
             Case f.pos(NABG, True, True)
                 If fpS.Cells(row, f.pos(NABG, True, True)).Locked = False Then NABG셀이탈()
             Case f.pos(SAINNO, True, True)
-                If aodt = True And fpS.Cells(row, f.pos(SAINNO, True, True)).Locked = False Then SAINNO셀이탈()
+                If is사원수수료입력 = True And fpS.Cells(row, f.pos(SAINNO, True, True)).Locked = False Then SAINNO셀이탈()
             Case Else : GF_DISP(row, True, True)
         End Select
     End Sub

@@ -20,7 +20,7 @@ Partial Public Class TIOSHEET
     '/////////////
 
 
-    Private aodw As Integer
+    Private n이전날짜 As Integer
 
     ''' <summary>
     ''' Ignored until isFormLoad is set, so the check state and saved setting only change after the
@@ -92,18 +92,18 @@ Partial Public Class TIOSHEET
     Private Sub ctm수량2입력_Click(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles ctm수량2입력.Click
     End Sub
     ''' <summary>
-    ''' Up날짜 acts only as a one-day stepper for dt날짜: aodw holds the previous spinner value, so a
-    ''' rise moves the date forward one day and a fall moves it back one day. For example, with aodw
-    ''' 0, going up to 1 adds a day and sets aodw to 1, and going back to 0 subtracts a day.
+    ''' Up날짜 acts only as a one-day stepper for dt날짜: n이전날짜 holds the previous spinner value, so a
+    ''' rise moves the date forward one day and a fall moves it back one day. For example, with n이전날짜
+    ''' 0, going up to 1 adds a day and sets n이전날짜 to 1, and going back to 0 subtracts a day.
     ''' </summary>
     Private Sub Up날짜_ValueChanged(ByVal PTR_EVENT_SENDER As Object, ByVal PTR_EVENT_ARGS As System.EventArgs) Handles Up날짜.ValueChanged
-        If Up날짜.Value > aodw Then
+        If Up날짜.Value > n이전날짜 Then
             dt날짜.Value = dt날짜.Value.AddDays(1)
         Else
             dt날짜.Value = dt날짜.Value.AddDays(-1)
         End If
         ' Saving the new value here is what lets the next change be compared as up or down.
-        aodw = CInt(Up날짜.Value)
+        n이전날짜 = CInt(Up날짜.Value)
         dt날짜.Focus()
     End Sub
     ''' <summary>

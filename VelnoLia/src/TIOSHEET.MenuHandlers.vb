@@ -176,8 +176,8 @@ Partial Public Class TIOSHEET
 
             is상호확인완료 = False
         End If
-        If aoen Then
-            aoen = False
+        If is상호포커스요청 Then
+            is상호포커스요청 = False
             tb상호.Focus()
         End If
         If is가상시계날짜 Then

@@ -2,10 +2,10 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
 
 
     ''' <summary>
-    ''' aodt, declared on the same line, must be True together with mSa &gt; 0 for F행금액계산 to run the
+    ''' is사원수수료입력, declared on the same line, must be True together with mSa &gt; 0 for F행금액계산 to run the
     ''' staff commission step.
     ''' </summary>
-    Public OilUtil As Cilutil : Private aodt As Boolean
+    Public OilUtil As Cilutil : Private is사원수수료입력 As Boolean
     ''' <summary>
     ''' F행금액계산 sets this to True after it hands the row to OilUtil.F셋트판매.
     ''' </summary>
@@ -173,7 +173,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         End If
 
         ' A new connection is opened and closed for each commission calculation.
-        If aodt = True AndAlso mSa > 0 Then
+        If is사원수수료입력 = True AndAlso mSa > 0 Then
             Dim conn As New OleDb.OleDbConnection(config.ConnStr)
             conn.Open()
             OilUtil.F사원수수료(conn, mRow, mSa, mComp, xDanga)

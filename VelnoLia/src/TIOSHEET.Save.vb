@@ -467,7 +467,7 @@ Partial Public Class TIOSHEET : Inherits System.Windows.Forms.Form
         AO.is납품예정일체크 = m납품예정일체크
         AO.dt납품예정일 = dt납품예정일.Value
         AO.lb출고액값 = lb출고액값
-        AO.old납품예정일 = aoer
+        AO.old납품예정일 = m원래납품예정일
         AO.GTIT삭제대상 = GTIT삭제대상
         AO.F전표HIS기록()
         AO.Excute(is주문신규로만처리)

@@ -16,7 +16,7 @@ Imports System.ComponentModel.Container
 Partial Public Class TIOSHEET 
     Inherits System.Windows.Forms.Form
 
-    Private aocz As Boolean
+    Private is닫기확인생략 As Boolean
     Private aodh As Boolean
     Private aods As Boolean
     Private aoep As Boolean
@@ -253,8 +253,8 @@ Partial Public Class TIOSHEET
         Dim myStr As String
         Dim tmpCon As OleDb.OleDbConnection
 
-        ' With aocz set, closing skips the F닫기확인 check and the change log entirely.
-        If Me.aocz = True Then Exit Sub
+        ' With is닫기확인생략 set, closing skips the F닫기확인 check and the change log entirely.
+        If Me.is닫기확인생략 = True Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
         ' When F닫기확인 returns False the close is cancelled, but the menu comparison below still

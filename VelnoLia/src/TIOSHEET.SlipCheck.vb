@@ -73,7 +73,7 @@ Partial Public Class TIOSHEET
             mConn.Close() : F대기커서끄기()
             Return False
         End If
-        aogg()
+        F입력구분라벨설정()
 
 
         '원본출력권한 점검

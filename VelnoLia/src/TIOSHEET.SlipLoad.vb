@@ -2,7 +2,7 @@ Partial Public Class TIOSHEET
     Inherits System.Windows.Forms.Form
 
     Dim aodg As Boolean
-    Dim aoer As DateTime
+    Dim m원래납품예정일 As DateTime
     ''' <summary>
     ''' In F_READ_JUN, when cfgFWORK is 8 and the slip kind is 1 or 3, n헤더거래처 and n헤더지점 take IL12RQ and
     ''' IL15RQ from the chosen row. They are then used as the customer and branch codes for the
@@ -18,7 +18,7 @@ Partial Public Class TIOSHEET
     ''' </summary>
     Private Sub 단위전표읽음()
         Dim i As Integer = fpS.ActiveRowIndex
-        If aodt Then
+        If is사원수수료입력 Then
             ' The IL91_BIGO2 cell holds several values packed into one string, so it is decoded,
             ' only 사원수수료 is replaced, and the whole string is encoded back. For example, 변경열 "15"
             ' gives a commission of 15 in both the hidden cell and the 사원수수료 column.
@@ -271,9 +271,9 @@ Partial Public Class TIOSHEET
                         tb송장.Text = ""
                         dt납품예정일.Value = config.x가상시계
                     End If
-                    ' aoer keeps the delivery date as loaded. mUpdate is cleared so that filling
+                    ' m원래납품예정일 keeps the delivery date as loaded. mUpdate is cleared so that filling
                     ' the fields does not count as a user edit.
-                    aoer = dt납품예정일.Value
+                    m원래납품예정일 = dt납품예정일.Value
                     mUpdate = False
                 ElseIf dt.Rows.Count > 0 Then
                     tb비고1.Text = util.NullToStr(dt.Rows(0)("비고1")).TrimEnd

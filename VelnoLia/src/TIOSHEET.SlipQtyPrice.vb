@@ -203,7 +203,7 @@ Partial Public Class TIOSHEET
            End If
 
            '특판가능도록,사원수수료기능(매출입력)------------------------------------------------------------------------
-           If aodt = True Then
+           If is사원수수료입력 = True Then
                ' Opens a fresh connection for each commission update and closes it right after;
                ' it is used only when an employee is set.
                If mSa > 0 Then

@@ -104,7 +104,7 @@ Partial Public Class TIOSHEET
         fpS.RowCount = dt.Rows.Count
         n자료수 = dt.Rows.Count
 
-        ' Decoded again for each row from 비고2. It supplies autokey발주 for 발주번호 and, when aodt is
+        ' Decoded again for each row from 비고2. It supplies autokey발주 for 발주번호 and, when is사원수수료입력 is
         ' set, the commission.
         Dim Biz As New IL91_BIGO2
         For k = 0 To dt.DefaultView.Count - 1
@@ -128,7 +128,7 @@ Partial Public Class TIOSHEET
                 fpS.Cells(k, Me.f.pos("단가", True, True)).Text = .Item("단가")
                 fpS.Cells(k, Me.f.pos("구매단가", True, True)).Text = .Item("구매단가")
 
-                If aodt Then
+                If is사원수수료입력 Then
                     fpS.Cells(k, Me.f.pos("사원수수료", True, True)).Text = util.TRA(Biz.사원수수료)
                 Else
                     fpS.Cells(k, Me.f.pos("사원수수료", True, True)).Text = util.NullToStr(.Item("사원수수료"))

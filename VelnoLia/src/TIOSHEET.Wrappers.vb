@@ -303,7 +303,7 @@ Partial Public Class TIOSHEET
         SANRAY셀이탈() : Go다음셀이동(False)
     End Sub
     Private Sub SAINNO셀엔터()
-        If aodt Then SAINNO셀이탈()
+        If is사원수수료입력 Then SAINNO셀이탈()
         Go다음셀이동(False)
     End Sub
     Private Sub SACONNO셀엔터()

@@ -156,8 +156,8 @@ Partial Public Class TIOSHEET
 
     Private Sub bt되돌리기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt되돌리기.Click
 
-        Call F복사쓰기(Me.aoff, "", True)
-        Me.aoff = New ArrayList
+        Call F복사쓰기(Me.al되돌리기행, "", True)
+        Me.al되돌리기행 = New ArrayList
         Me.bt되돌리기.Visible = False
 
     End Sub
