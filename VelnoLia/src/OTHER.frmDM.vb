@@ -12,7 +12,7 @@ Partial Public Class frmDM
     ''' checkbox choice is written under pdd only if it differs from pdg, the value loaded at
     ''' startup, so an unchanged choice causes no write.
     ''' </summary>
-    Private Sub frmDM_FormClosing(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub pdv(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         fpUTIL.F폭저장(fpS, pct, pcw)
         fpUTIL.F폭저장(Fp거래S, pcr, pcv)
         Dim v As String = ""
@@ -20,10 +20,10 @@ Partial Public Class frmDM
         If (pdg <> v) Then cfg(pdd, v)
     End Sub
     ''' <summary>
-    ''' Load-time setup. pdr and pds must have spFIELD and spEXTEND assigned before fp정의 runs. F여백그리드설정
-    ''' runs last, and only after it returns is is로드완료 set to True.
+    ''' Load-time setup. pdr and pds must have spFIELD and spEXTEND assigned before fp정의 runs. pdy
+    ''' runs last, and only after it returns is pdp set to True.
     ''' </summary>
-    Private Sub frmDM_Load(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
+    Private Sub pdw(ByVal a As Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Me.KeyPreview = True
         Me.Fp2.Visible = False
@@ -45,7 +45,7 @@ Partial Public Class frmDM
         F폰트("수신자폰트")
         F폰트("우편번호폰트")
 
-        ' An empty stored value falls back to pde. The result stays in pdg so frmDM_FormClosing can compare
+        ' An empty stored value falls back to pde. The result stays in pdg so pdv can compare
         ' against it on close.
         pdg = cfgRead(pdd, pde, "")
         If (pdg = "") Then pdg = pde
@@ -134,7 +134,7 @@ Partial Public Class frmDM
         Fp시작위치S.OperationMode = OperationMode.ReadOnly
         Fp시작위치S.SelectionUnit = Model.SelectionUnit.Cell
         Fp시작위치S.SelectionPolicy = Model.SelectionPolicy.Single
-        ' The top-left label cell starts selected, giving bt테스트인쇄_Click's start-position calculation a
+        ' The top-left label cell starts selected, giving ped's start-position calculation a
         ' defined cell from the beginning.
         Fp시작위치S.AddSelection(0, 0, 1, 1)
 
@@ -193,14 +193,14 @@ Partial Public Class frmDM
 
         ' In a single-line If, both colon-separated statements run only when MAINWORK is 관리제품.
         If config.MAINWORK = "관리제품" Then cb거래처정렬.Enabled = False : gb출력조건.Enabled = False
-        F여백그리드설정()
-        is로드완료 = True
+        pdy()
+        pdp = True
     End Sub
     ''' <summary>
     ''' lb전체출력 is shown only when both range boxes are blank after trimming, and it is re-evaluated
     ''' on every key release in either box.
     ''' </summary>
-    Private Sub tb거래처범위_KeyUp(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처끝범위.KeyUp, tb거래처시작범위.KeyUp
+    Private Sub pdx(ByVal a As Object, ByVal b As System.Windows.Forms.KeyEventArgs) Handles tb거래처끝범위.KeyUp, tb거래처시작범위.KeyUp
         If tb거래처시작범위.Text.Trim = "" And tb거래처끝범위.Text.Trim = "" Then
             lb전체출력.Visible = True
         Else
@@ -211,7 +211,7 @@ Partial Public Class frmDM
     ''' Sets up the two margin grids, fills the five field combos, restores their saved choices and
     ''' numbers the label cells.
     ''' </summary>
-    Private Sub F여백그리드설정()
+    Private Sub pdy()
         Fp낱개여백S.DefaultStyle.HorizontalAlignment = CellHorizontalAlignment.Center
         Fp낱개여백S.DefaultStyle.VerticalAlignment = CellVerticalAlignment.Center
 
@@ -242,7 +242,7 @@ Partial Public Class frmDM
         ComboBox5.MaxDropDownItems = 20
 
         ' The value stored under pcx holds five 2-digit indices in combo order, the same layout
-        ' bt저장_Click writes. For example, "0003010204" selects 0, 3, 1, 2 and 4; a missing segment reads
+        ' pea writes. For example, "0003010204" selects 0, 3, 1, 2 and 4; a missing segment reads
         ' as 0 through Val.
         Dim v As String = cfgRead(pcx, pcy, "")
 
@@ -255,8 +255,8 @@ Partial Public Class frmDM
         F폭줄디자인(Fp전체여백.Sheets(0), pda, pcz)
         F폭줄디자인(Fp낱개여백.Sheets(0), pdc, pdb)
 
-        ' F필드콤보반영 copies the chosen field names into column 0 before the captions are filled.
-        F필드콤보반영()
+        ' peb copies the chosen field names into column 0 before the captions are filled.
+        peb()
         Dim x As Integer, y As Integer, z As Integer
         ' Captions start at row 1 and column 1 and count across each row, then down. For a 3×4
         ' interior, the first row holds positions 1–4 and the last row holds 9–12.
@@ -267,14 +267,14 @@ Partial Public Class frmDM
             Next
         Next
     End Sub
-    Private Sub bt종료_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
+    Private Sub pdz(ByVal a As Object, ByVal b As System.EventArgs) Handles bt종료.Click
         Me.Close()
     End Sub
     ''' <summary>
-    ''' Writes the combo indices in the two-digit layout F여백그리드설정 parses, then the label and image text,
+    ''' Writes the combo indices in the two-digit layout pdy parses, then the label and image text,
     ''' both grids' widths and row heights, and finally re-runs F폰트 for the three fonts.
     ''' </summary>
-    Private Sub bt저장_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장.Click
+    Private Sub pea(ByVal a As Object, ByVal b As System.EventArgs) Handles bt저장.Click
         Dim v As String = ""
         v &= drSTR(ComboBox1.SelectedIndex, 2)
         v &= drSTR(ComboBox2.SelectedIndex, 2)
@@ -298,7 +298,7 @@ Partial Public Class frmDM
     ''' <summary>
     ''' Rows 0 to 4 of column 0 mirror ComboBox1 to ComboBox5 in order.
     ''' </summary>
-    Private Sub F필드콤보반영()
+    Private Sub peb()
         Fp낱개여백S.Cells(0, 0).Text = ComboBox1.Text
         Fp낱개여백S.Cells(1, 0).Text = ComboBox2.Text
         Fp낱개여백S.Cells(2, 0).Text = ComboBox3.Text
@@ -310,7 +310,7 @@ Partial Public Class frmDM
     ''' empty key, the label and image settings are blanked, and F폰트 is called with True for each
     ''' font.
     ''' </summary>
-    Private Sub bt디폴트_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt디폴트.Click
+    Private Sub pec(ByVal a As Object, ByVal b As System.EventArgs) Handles bt디폴트.Click
         If MsgBox("현재 폭설정을 초기화하시겠습니까?", MsgBoxStyle.YesNo, "복구 확인") = MsgBoxResult.No Then Exit Sub
         F폭줄디자인(Fp전체여백.Sheets(0), pda, "")
         F폭줄디자인(Fp낱개여백.Sheets(0), pdc, "")
@@ -326,25 +326,25 @@ Partial Public Class frmDM
     ''' <summary>
     ''' Builds a test print from the current settings and shows it in a modal preview.
     ''' </summary>
-    Private Sub bt테스트인쇄_Click(ByVal a As Object, ByVal b As System.EventArgs) Handles bt테스트인쇄.Click
+    Private Sub ped(ByVal a As Object, ByVal b As System.EventArgs) Handles bt테스트인쇄.Click
         Dim 아이디 As String
         Dim row As Integer = Fp시작위치S.ActiveRowIndex
         Dim col As Integer = Fp시작위치S.ActiveColumnIndex
         ' The starting label is a zero-based cell index counted across rows. Row 1, column 2 on a
         ' 4-column grid gives 1×4+2 = 6; no active cell gives 0.
         If row < 0 Or col < 0 Then
-            n시작칸 = 0
+            pdl = 0
         Else
-            n시작칸 = row * Fp시작위치S.ColumnCount + col
+            pdl = row * Fp시작위치S.ColumnCount + col
         End If
-        F라벨좌표계산()
+        pee()
         ' Clearing starts at row 1 and column 1, so header row 0 and column 0 keep their contents.
         Fp전체여백S.ClearRange(1, 1, Fp전체여백S.RowCount, Fp전체여백S.ColumnCount, True)
-        a라벨줄(0) = ComboBox1.Text
-        a라벨줄(1) = ComboBox2.Text
-        a라벨줄(2) = ComboBox3.Text
-        a라벨줄(3) = ComboBox4.Text
-        a라벨줄(4) = ComboBox5.Text
+        pdj(0) = ComboBox1.Text
+        pdj(1) = ComboBox2.Text
+        pdj(2) = ComboBox3.Text
+        pdj(3) = ComboBox4.Text
+        pdj(4) = ComboBox5.Text
 
         With Fp전체여백S.PrintInfo
             .ShowColumnHeaders = False
@@ -360,18 +360,18 @@ Partial Public Class frmDM
         config.PageEnd = 99999
         config.TotalPage = 1
 
-        ' ListDM takes the field layout (pdr), the target grid, coordinates (m전체좌표), the five label
-        ' fields (a라벨줄), rectangles (a필드영역), the start index (n시작칸) and the three fonts.
+        ' ListDM takes the field layout (pdr), the target grid, coordinates (pdi), the five label
+        ' fields (pdj), rectangles (pdk), the start index (pdl) and the three fonts.
         Dim ft As New ListDM()
 
         ft.f = pdr
         ft.is테스트 = True
         ft.FpS = Fp전체여백S
         ft.Fp디엠 = Fp전체여백
-        ft.al전체좌표 = m전체좌표
-        ft.a라벨내용 = a라벨줄
-        ft.a사각형 = a필드영역
-        ft.n시작위치 = n시작칸
+        ft.al전체좌표 = pdi
+        ft.a라벨내용 = pdj
+        ft.a사각형 = pdk
+        ft.n시작위치 = pdl
         ft.Font기본 = pdm
         ft.Font수신자 = pdn
         ft.Font우편번호 = pdo
@@ -386,7 +386,7 @@ Partial Public Class frmDM
         ff.autoCenter = False
         ff.is중간범위인쇄 = True
         ' ShowDialog blocks until the preview closes. After that, the captions are renumbered with
-        ' the (사용불가) marker, in the same order F여백그리드설정 uses.
+        ' the (사용불가) marker, in the same order pdy uses.
         ff.ShowDialog()
         ff.Dispose()
         ft.Dispose()

@@ -5,21 +5,21 @@ Partial Public Class frmDM
 	Inherits System.Windows.Forms.Form
 	
 	''' <summary>
-	''' Gate for Timer2: while is로드완료 is False every tick does nothing.
+	''' Gate for Timer2: while pdp is False every tick does nothing.
 	''' </summary>
-	Dim is로드완료 As Boolean
+	Dim pdp As Boolean
 	
 	Private Sub bt액셀출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt액셀출력.Click
         ' The combo texts are read fresh on each click, so the export always follows the current
         ' combo choices.
-        a라벨줄(0) = ComboBox1.Text : a라벨줄(1) = ComboBox2.Text : a라벨줄(2) = ComboBox3.Text : a라벨줄(3) = ComboBox4.Text : a라벨줄(4) = ComboBox5.Text
+        pdj(0) = ComboBox1.Text : pdj(1) = ComboBox2.Text : pdj(2) = ComboBox3.Text : pdj(3) = ComboBox4.Text : pdj(4) = ComboBox5.Text
 
 		Dim i, c, ee As Integer
 		Dim fm As New frmPRINT
 		ReDim fm.spFIELD(4, 2)
         ' One row per output column: the chosen column name in the first slot, the other two slots
         ' empty.
-        fm.spFIELD = New String(,) {{a라벨줄(0), "", ""}, {a라벨줄(1), "", ""}, {a라벨줄(2), "", ""}, {a라벨줄(3), "", ""}, {a라벨줄(4), "", ""}}
+        fm.spFIELD = New String(,) {{pdj(0), "", ""}, {pdj(1), "", ""}, {pdj(2), "", ""}, {pdj(3), "", ""}, {pdj(4), "", ""}}
 		fm.spEXTEND = New String(,) {}
 		fm.Text = "DM ???"
 		fm.Title = "DM"
@@ -43,12 +43,12 @@ Partial Public Class frmDM
                             ' One column name leaves its cell empty, another passes the text
                             ' through STRT twice with "[" and then "]", and every other name
                             ' copies the cell text unchanged.
-                            Select Case a라벨줄(c)
+                            Select Case pdj(c)
                                 Case "??"
                                 Case "?????"
-                                    fm.fpS.Cells(x, c).Text = STRT(STRT(fpS.Cells(y, pdr.pos(a라벨줄(c), True, True)).Text, "[", ""), "]", "")
+                                    fm.fpS.Cells(x, c).Text = STRT(STRT(fpS.Cells(y, pdr.pos(pdj(c), True, True)).Text, "[", ""), "]", "")
                                 Case Else
-                                    fm.fpS.Cells(x, c).Text = fpS.Cells(y, pdr.pos(a라벨줄(c), True, True)).Text
+                                    fm.fpS.Cells(x, c).Text = fpS.Cells(y, pdr.pos(pdj(c), True, True)).Text
                             End Select
                         Next c
                     End With
@@ -66,7 +66,7 @@ Partial Public Class frmDM
 	
 	
 	Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-		If is로드완료 = True Then
+		If pdp = True Then
 			' This setting stops the tick before the timer is touched, so the timer keeps running.
 			If config.x외부거래처연동금지 = True Then Exit Sub
 			' The timer is off while the query is built and run, and it is switched back on at the
@@ -87,10 +87,10 @@ Partial Public Class frmDM
 				Else
 					sel = sel & " where ???????????=' ' "
 				End If
-				' The code list is emptied before F자료추가 runs, so each set of codes is queried once
+				' The code list is emptied before pej runs, so each set of codes is queried once
 				' and later ticks skip until new codes are added.
 				config.x외부거래처코드 = New System.Collections.ArrayList
-				F자료추가(sel)
+				pej(sel)
 			End If
 			Timer2.Enabled = True
 		End If

@@ -193,13 +193,13 @@ Partial Public Class frmDM
     End Sub
 #End Region
     ''' <summary>
-    ''' These pd fields are handed to ListDM in bt인쇄. m전체좌표 becomes al전체좌표, a라벨줄 the label lines, a필드영역
-    ''' the rectangles, n시작칸 the start slot, and pdm, pdn and pdo the three fonts.
+    ''' These pd fields are handed to ListDM in bt인쇄. pdi becomes al전체좌표, pdj the label lines, pdk
+    ''' the rectangles, pdl the start slot, and pdm, pdn and pdo the three fonts.
     ''' </summary>
-    Dim m전체좌표 As ArrayList
-    Dim a라벨줄() As String
-    Dim a필드영역() As System.Drawing.RectangleF
-    Dim n시작칸 As Integer
+    Dim pdi As ArrayList
+    Dim pdj() As String
+    Dim pdk() As System.Drawing.RectangleF
+    Dim pdl As Integer
     Dim pdm, pdn, pdo As System.Drawing.Font
     Dim pdr As fp유틸
 
@@ -253,26 +253,26 @@ Partial Public Class frmDM
         ' count plus column: with 3 columns, row 2 and column 1 give 2 × 3 + 1 = 7, the eighth
         ' slot.
         If r < 0 Or c < 0 Then
-            n시작칸 = 0
+            pdl = 0
         Else
-            n시작칸 = r * Fp시작위치S.ColumnCount + c
+            pdl = r * Fp시작위치S.ColumnCount + c
         End If
 
-        ' F라벨좌표계산 runs after the start slot is set and before the label lines are filled. PD is built
+        ' pee runs after the start slot is set and before the label lines are filled. PD is built
         ' afterwards, so the pd fields as they stand after this call are what the preview
         ' receives.
-        F라벨좌표계산()  '20080307
+        pee()  '20080307
 
         ' The final True limits clearing to data, and starting at row 1, column 1 leaves row 0 and
         ' column 0 of the margin sheet untouched.
         Fp전체여백S.ClearRange(1, 1, Fp전체여백S.RowCount, Fp전체여백S.ColumnCount, True)
 
         '여기서 a라벨내용 배열에 수정
-        a라벨줄(0) = ComboBox1.Text
-        a라벨줄(1) = ComboBox2.Text
-        a라벨줄(2) = ComboBox3.Text
-        a라벨줄(3) = ComboBox4.Text
-        a라벨줄(4) = ComboBox5.Text
+        pdj(0) = ComboBox1.Text
+        pdj(1) = ComboBox2.Text
+        pdj(2) = ComboBox3.Text
+        pdj(3) = ComboBox4.Text
+        pdj(4) = ComboBox5.Text
 
         ' These settings go on Fp전체여백S, the margin sheet, not on FpS2. They turn on preview, grid
         ' lines and a border and hide both header bands.
@@ -290,17 +290,17 @@ Partial Public Class frmDM
         config.PageEnd = 99999 '설정된 마지막까지
         config.TotalPage = config.PageEnd    '설정된 마지막까지
 
-        ' The arrays are reference types, so PD holds the same m전체좌표, a라벨줄 and a필드영역 objects as this
+        ' The arrays are reference types, so PD holds the same pdi, pdj and pdk objects as this
         ' form, not copies of them.
         Dim PD = New ListDM
         PD.f = pdr
         PD.is테스트 = False
         PD.FpS = FpS2
         PD.Fp디엠 = Fp전체여백
-        PD.al전체좌표 = m전체좌표
-        PD.a라벨내용 = a라벨줄
-        PD.a사각형 = a필드영역
-        PD.n시작위치 = n시작칸
+        PD.al전체좌표 = pdi
+        PD.a라벨내용 = pdj
+        PD.a사각형 = pdk
+        PD.n시작위치 = pdl
         PD.Font기본 = pdm
         PD.Font수신자 = pdn
         PD.Font우편번호 = pdo

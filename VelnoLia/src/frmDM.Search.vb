@@ -14,8 +14,8 @@ Partial Public Class frmDM
     ''' Filled by the search handler with the 전표 rows for the chosen date. It is replaced with a new
     ''' DataSet on every search.
     ''' </summary>
-    Dim ds전표 As DataSet '로컬 DB Dataset
-    Dim da전표 As OleDb.OleDbDataAdapter
+    Dim pci As DataSet '로컬 DB Dataset
+    Dim pcj As OleDb.OleDbDataAdapter
     ''' <summary>
     ''' Shared by the search and the print-list handlers. Because the print-list handler sets
     ''' RowFilter on it and never clears it, the view stays filtered until the next search builds a
@@ -58,20 +58,20 @@ Partial Public Class frmDM
                 ",계산서번호 " & SQL
         SQL += " and 거래일자>= " & pcn & " and 거래일자<= " & pco & " "
 
-        ds전표 = New DataSet()
+        pci = New DataSet()
         Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(config.ConnStr)
-        da전표 = New OleDb.OleDbDataAdapter(SQL, cn)
+        pcj = New OleDb.OleDbDataAdapter(SQL, cn)
 
         ' A failed Fill only shows the message. Execution then goes on to build the view from
         ' whatever the DataSet holds.
         Try
-            da전표.Fill(ds전표, "전표")
+            pcj.Fill(pci, "전표")
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
 
 
-        pck = New DataView(ds전표.Tables("전표"))
+        pck = New DataView(pci.Tables("전표"))
         pck.RowStateFilter = DataViewRowState.CurrentRows
         ' Sorting by 거래처 keeps rows of one account next to each other in the view.
         pck.Sort = "거래처"  ' DETAIL/TOTAL 체크를 위하여 상단처리여부체크가 필요함.
@@ -182,7 +182,7 @@ Partial Public Class frmDM
     ''' <summary>
     ''' The editor or browser used depends on the form's WORK value: 매입처, 매출처 or 고객. code starts at
     ''' 0. If WORK matches none of the cases, or the 고객 browser is not closed with OK, nothing is
-    ''' passed to F자료추가.
+    ''' passed to pej.
     ''' </summary>
     Private Sub 개별추가_Click(sender As Object, e As EventArgs) Handles bt개별추가.Click
         Dim code As Integer
@@ -213,9 +213,9 @@ Partial Public Class frmDM
         End Select
 
         Cursor = Cursors.Arrow
-        ' F자료추가 is called only for a positive code, with a message that includes pch and the code.
+        ' pej is called only for a positive code, with a message that includes pch and the code.
         If code > 0 Then
-            F자료추가("[폼: " & "거래처" & "]" & pch & " 거래처" & code)
+            pej("[폼: " & "거래처" & "]" & pch & " 거래처" & code)
         End If
     End Sub
 
