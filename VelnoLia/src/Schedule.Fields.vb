@@ -13,10 +13,10 @@ Partial Public Class Schedule
     ''' </summary>
     Private n줄폭 As Integer
     ''' <summary>
-    ''' Kind characters (second character of REE2), aligned with a구분명's labels and akrl's RGB triples.
+    ''' Kind characters (second character of REE2), aligned with a구분명's labels and a구분색상's RGB triples.
     ''' </summary>
-    Private akrj() As String
-    Private akrl(,) As Integer
+    Private a구분문자() As String
+    Private a구분색상(,) As Integer
     ''' <summary>
     ''' Set by TextToRtf when a cell needs rich text: ty리치텍스트 is then used, ty텍스트 otherwise.
     ''' </summary>

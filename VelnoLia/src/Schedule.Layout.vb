@@ -181,12 +181,12 @@ Partial Public Class Schedule
             ' fall within that list.
             FpDayS.Cells(i, col반복주기).Text = cb반복주기.Items(crow("REE10S"))
 
-            ' The second character of REE2 is looked up in akrj. Its position picks the label in
-            ' a구분명 and the RGB triple in akrl, so these three arrays must stay aligned index for
+            ' The second character of REE2 is looked up in a구분문자. Its position picks the label in
+            ' a구분명 and the RGB triple in a구분색상, so these three arrays must stay aligned index for
             ' index.
             Nid = SUBS(crow("REE2"), 2, 1)
 
-            ckid = Array.IndexOf(akrj, Nid)
+            ckid = Array.IndexOf(a구분문자, Nid)
 
             FpDayS.Cells(i, col구분).ForeColor = Color.White
 
@@ -197,7 +197,7 @@ Partial Public Class Schedule
             Else
                 FpDayS.Cells(i, col구분).Text = a구분명(ckid)
 
-                FpDayS.Cells(i, col구분).BackColor = Color.FromArgb(akrl(ckid, 0), akrl(ckid, 1), akrl(ckid, 2))
+                FpDayS.Cells(i, col구분).BackColor = Color.FromArgb(a구분색상(ckid, 0), a구분색상(ckid, 1), a구분색상(ckid, 2))
             End If
 
             FpDayS.Cells(i, akrc).Text = crow("REE9")
