@@ -2,7 +2,7 @@ Partial Public Class POSprint
 
     ''' <summary>
     ''' The work kinds (InWorkKind) whose invoice goes to mJi instead of mCust. The numbers are the
-    ''' ones TIOSHEET tests for the same rule (22, 23, 28 and 31, TIOSHEET.23/27); which name goes
+    ''' ones TIOSHEET tests for the same rule (22, 23, 28 and 31, TIOSHEET.Save and TIOSHEET.TaxClose); which name goes
     ''' with which number follows the order in which both lists are written.
     ''' </summary>
     Friend NotInheritable Class POSdata

@@ -2,7 +2,7 @@
 Imports HiddenRuntime = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 
 Partial Class SILSA
-    ' The exclusion clause altw splices into its stock query when CK제외품목보기 is off; its text is hidden.
+    ' The exclusion clause F실사목록읽기 splices into its stock query when CK제외품목보기 is off; its text is hidden.
     Private ReadOnly ck제외용SQL As String = HiddenRuntime.eaFkVdCf4("ck제외용SQL")
     ''' <summary>
     ''' The stripped company settings ctm핸디터미널변환 reads: the branch count file's path and the
