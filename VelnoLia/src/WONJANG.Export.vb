@@ -2,9 +2,9 @@ Partial Public Class WONJANG
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Writes three statement lines for each loaded row whose arvz is 98 or 99 to a new timestamped
+    ''' Writes three statement lines for each loaded row whose i계정 is 98 or 99 to a new timestamped
     ''' text file, then opens that file. The pieces of each line come from the row's code text in
-    ''' arxr and from arvo, arvt and arwe. Rows with any other arvz are skipped, so the file can end
+    ''' arxr and from s전표, s적요 and d행수량. Rows with any other i계정 are skipped, so the file can end
     ''' up empty.
     ''' </summary>
     Private Sub asev(ByVal cn As OleDb.OleDbConnection)
@@ -43,22 +43,22 @@ Partial Public Class WONJANG
         ' lists) by the same index. Each of those lists must hold at least arwu.Count items, or
         ' Item throws ArgumentOutOfRangeException.
         For i = 0 To arwu.Count - 1 Step 1
-            ' F현재행읽기(i) runs for every index before any per-row value is read. arvz, arvt, arvo and
-            ' arwe are only used after this call.
+            ' F현재행읽기(i) runs for every index before any per-row value is read. i계정, s적요, s전표 and
+            ' d행수량 are only used after this call.
             Call F현재행읽기(i)
 
             sWORK = arxr.Item(i)
             ' With Or, both comparisons are always evaluated. That does no harm here, because both
             ' only compare an Integer.
-            If arvz = 98 Or arvz = 99 Then
-                ' drSPLIT runs on arvt with fixed arguments, and only element 0 of its result is
+            If i계정 = 98 Or i계정 = 99 Then
+                ' drSPLIT runs on s적요 with fixed arguments, and only element 0 of its result is
                 ' kept. That first piece is the value inserted into all three statements.
-                sPOJANG = util.drSPLIT(arvt, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615440), 2, 1000)(0)
+                sPOJANG = util.drSPLIT(s적요, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615440), 2, 1000)(0)
                 ' Setting Length to 0 clears the builder so each statement starts empty, while the
                 ' same StringBuilder is reused across rows.
                 sSQL.Length = 0
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615446))
-                sSQL.Append(util.STRT(util.YEAR4(arvo), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615456), ""))
+                sSQL.Append(util.STRT(util.YEAR4(s전표), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615456), ""))
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615462))
                 sSQL.Append(sPOJANG)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615468))
@@ -70,7 +70,7 @@ Partial Public Class WONJANG
 
                 sSQL.Length = 0
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615502))
-                sSQL.Append(util.STRT(util.YEAR4(arvo), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615512), ""))
+                sSQL.Append(util.STRT(util.YEAR4(s전표), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615512), ""))
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615518))
                 sSQL.Append(sPOJANG)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615524))
@@ -81,17 +81,17 @@ Partial Public Class WONJANG
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615530))
                 sSQL.Append(util.SUBS(sWORK, 11, 10).Trim)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615536))
-                ' arwe is formatted through util.TRA with config.xxPICEA, passed through STRT, and
+                ' d행수량 is formatted through util.TRA with config.xxPICEA, passed through STRT, and
                 ' trimmed before being appended.
-                sSQL.Append(util.STRT(util.TRA(arwe, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615542), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615548), "").Trim)
+                sSQL.Append(util.STRT(util.TRA(d행수량, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615542), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615548), "").Trim)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615554))
                 objWriter.WriteLine(util.SUBS(sSQL.ToString, 1, sSQL.ToString.Length - 1))
 
-                ' The third statement uses only the year from arvo and sPOJANG, not the row's code
+                ' The third statement uses only the year from s전표 and sPOJANG, not the row's code
                 ' fields.
                 sSQL.Length = 0
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615560))
-                sSQL.Append(util.STRT(util.YEAR4(arvo), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615570), ""))
+                sSQL.Append(util.STRT(util.YEAR4(s전표), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615570), ""))
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615576))
                 sSQL.Append(sPOJANG)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615582))
@@ -110,7 +110,7 @@ Partial Public Class WONJANG
     ''' <summary>
     ''' Writes two statement lines per qualifying row to a timestamped file, then opens it. The
     ''' lines differ by ledger side (rd매출장 or rd매입장), by a classification worked out from the row
-    ''' code's prefix, and by the first character of arvt.
+    ''' code's prefix, and by the first character of s적요.
     ''' </summary>
     Private Sub asew(ByVal cn As OleDb.OleDbConnection)
         ' This export proceeds only when the check returns True.
@@ -148,7 +148,7 @@ Partial Public Class WONJANG
             ' All seven locals are String, because a VB.NET Dim list with one trailing As clause
             ' applies that type to every name in it.
             Dim osJIMIN0, osSANG0, osJUYO0, osSURYANG0, osDAJENGNAME0, osDAJENGGUBUN0, osBIGO0 As String
-            If arvz = 22 Or arvz = 23 Then
+            If i계정 = 22 Or i계정 = 23 Then
                 osJIMIN0 = arzd.Item(i)
                 osDAJENGNAME0 = arze.Item(i)
                 osBIGO0 = arzc.Item(i)
@@ -171,20 +171,20 @@ Partial Public Class WONJANG
                 Else
                     sGUBUN = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615714)
                 End If
-                ' As in asev, sPOJANG is element 0 of splitting arvt.
-                sPOJANG = util.drSPLIT(arvt, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615720), 2, 1000)(0)
+                ' As in asev, sPOJANG is element 0 of splitting s적요.
+                sPOJANG = util.drSPLIT(s적요, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615720), 2, 1000)(0)
                 Dim sWORK1 As String
                 ' sWORK1 is sPOJANG wrapped in one of four prefix/suffix pairs. The pair is chosen
-                ' first by ledger side and then by whether arvt starts with a given character,
+                ' first by ledger side and then by whether s적요 starts with a given character,
                 ' which gives four combinations.
                 If rd매출장.Checked Then
-                    If util.drLEFT(arvt, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615726) Then
+                    If util.drLEFT(s적요, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615726) Then
                         sWORK1 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615732) & sPOJANG & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615744)
                     Else
                         sWORK1 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615750) & sPOJANG & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615760)
                     End If
                 Else
-                    If util.drLEFT(arvt, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615768) Then
+                    If util.drLEFT(s적요, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615768) Then
                         sWORK1 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615774) & sPOJANG & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615784)
                     Else
                         sWORK1 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615792) & sPOJANG & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615804)
@@ -193,7 +193,7 @@ Partial Public Class WONJANG
                 sSQL.Length = 0
                 sSQL.Append(sGUBUN)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615810))
-                sSQL.Append(util.STRT(util.YEAR4(arvo), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615818), ""))
+                sSQL.Append(util.STRT(util.YEAR4(s전표), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615818), ""))
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615824))
                 sSQL.Append(sWORK1)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615830))
@@ -220,7 +220,7 @@ Partial Public Class WONJANG
                 End If
                 ' The two radio checks are independent Ifs. If neither button is checked, neither
                 ' side-specific part is appended, and the statement goes straight on to the
-                ' formatted arwe.
+                ' formatted d행수량.
                 If rd매출장.Checked = True Then
                     sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615928))
                 End If
@@ -234,16 +234,16 @@ Partial Public Class WONJANG
                     End If
                     sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615972))
                 End If
-                sSQL.Append(util.STRT(util.TRA(arwe, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615988), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615994), "").Trim)
+                sSQL.Append(util.STRT(util.TRA(d행수량, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615988), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3615994), "").Trim)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616000))
                 objWriter.WriteLine(util.SUBS(sSQL.ToString, 1, sSQL.ToString.Length - 1))
 
                 ' The second statement repeats sGUBUN, the year and sWORK1, then adds the two
-                ' fixed-position code fields and the formatted arwe.
+                ' fixed-position code fields and the formatted d행수량.
                 sSQL.Length = 0
                 sSQL.Append(sGUBUN)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616006))
-                sSQL.Append(util.STRT(util.YEAR4(arvo), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616014), ""))
+                sSQL.Append(util.STRT(util.YEAR4(s전표), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616014), ""))
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616020))
                 sSQL.Append(sWORK1)
                 ' This gives three outcomes. One sGUBUN value gets its own text. A purchase-side
@@ -261,7 +261,7 @@ Partial Public Class WONJANG
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616052))
                 sSQL.Append(util.SUBS(sWORK, 11, 10).Trim)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616058))
-                sSQL.Append(util.STRT(util.TRA(arwe, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616064), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616070), "").Trim)
+                sSQL.Append(util.STRT(util.TRA(d행수량, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616064), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616070), "").Trim)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616076))
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616082))
                 ' As with the first line, the last character of the built statement is left off
@@ -311,9 +311,9 @@ Partial Public Class WONJANG
 
             sWORK = arxr.Item(i)
             Dim osJIMIN0, osSANG0, osJUYO0, osSURYANG0, osDAJENGNAME0, osDAJENGGUBUN0, osBIGO0 As String
-            ' The source lists are chosen by arvz exactly as in asew, so the two exports stay
+            ' The source lists are chosen by i계정 exactly as in asew, so the two exports stay
             ' consistent for the same row.
-            If arvz = 22 Or arvz = 23 Then
+            If i계정 = 22 Or i계정 = 23 Then
                 osJIMIN0 = arzd.Item(i)
                 osDAJENGNAME0 = arze.Item(i)
                 osBIGO0 = arzc.Item(i)
@@ -331,17 +331,17 @@ Partial Public Class WONJANG
             ' Unlike asew, there is no 6-character split and no sGUBUN value, so each qualifying
             ' row yields exactly one line.
             If util.drLEFT(sWORK, 2) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616184) Then
-                sPOJANG = util.drSPLIT(arvt, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616192), 2, 1000)(0)
+                sPOJANG = util.drSPLIT(s적요, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616192), 2, 1000)(0)
                 sSQL.Length = 0
-                ' Every line begins with the year from arvo and sPOJANG. The side-specific fields
+                ' Every line begins with the year from s전표 and sPOJANG. The side-specific fields
                 ' follow.
-                sSQL.Append(util.STRT(util.YEAR4(arvo), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616198), ""))
+                sSQL.Append(util.STRT(util.YEAR4(s전표), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616198), ""))
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616204))
                 sSQL.Append(sPOJANG)
                 sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616210))
                 If rd매출장.Checked = True Then
                     ' SelectedIndex 3 is the fourth entry of cb이力제. It puts the name and note
-                    ' ahead of the code fields and arwe; any other selection, including -1 for
+                    ' ahead of the code fields and d행수량; any other selection, including -1 for
                     ' none, puts the codes first.
                     If cb이력제.SelectedIndex = 3 Then
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616216))
@@ -353,14 +353,14 @@ Partial Public Class WONJANG
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616242))
                         sSQL.Append(util.SUBS(sWORK, 11, 10).Trim)
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616248))
-                        sSQL.Append(util.STRT(util.TRA(arwe, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616254), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616260), "").Trim)
+                        sSQL.Append(util.STRT(util.TRA(d행수량, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616254), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616260), "").Trim)
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616266))
                     Else
                         sSQL.Append(util.SUBS(sWORK, 1, 6).Trim)
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616272))
                         sSQL.Append(util.SUBS(sWORK, 11, 10).Trim)
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616278))
-                        sSQL.Append(util.STRT(util.TRA(arwe, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616284), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616290), "").Trim)
+                        sSQL.Append(util.STRT(util.TRA(d행수량, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616284), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616290), "").Trim)
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616296))
                         sSQL.Append(util.STRT(osDAJENGNAME0, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616302), ""))
                         sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616308))
@@ -372,7 +372,7 @@ Partial Public Class WONJANG
                     sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616320))
                     sSQL.Append(util.SUBS(sWORK, 11, 10).Trim)
                     sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616326))
-                    sSQL.Append(util.STRT(util.TRA(arwe, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616332), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616338), "").Trim)
+                    sSQL.Append(util.STRT(util.TRA(d행수량, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616332), -1, -1), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616338), "").Trim)
                     sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616344))
                     sSQL.Append(util.STRT(osDAJENGNAME0, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616350), ""))
                     sSQL.Append(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3616356))
@@ -401,21 +401,21 @@ Partial Public Class WONJANG
     End Sub
 
     ''' <summary>
-    ''' arvo is passed to util.YEAR4 for the year part of every statement.
+    ''' s전표 is passed to util.YEAR4 for the year part of every statement.
     ''' </summary>
-    Private arvo As String
+    Private s전표 As String
     ''' <summary>
-    ''' arvt is both split to get sPOJANG and tested by its first character to choose sWORK1.
+    ''' s적요 is both split to get sPOJANG and tested by its first character to choose sWORK1.
     ''' </summary>
-    Private arvt As String
+    Private s적요 As String
     ''' <summary>
-    ''' arvz is compared with 98/99 in asev and with 22/23 in asew and asex.
+    ''' i계정 is compared with 98/99 in asev and with 22/23 in asew and asex.
     ''' </summary>
-    Private arvz As Integer
+    Private i계정 As Integer
     ''' <summary>
-    ''' arwe is formatted with config.xxPICEA before it is appended.
+    ''' d행수량 is formatted with config.xxPICEA before it is appended.
     ''' </summary>
-    Private arwe As Decimal
+    Private d행수량 As Decimal
     ''' <summary>
     ''' arwu's Count sets the number of rows every export loops over.
     ''' </summary>
@@ -425,7 +425,7 @@ Partial Public Class WONJANG
     ''' </summary>
     Private arxr As System.Collections.ArrayList
     ''' <summary>
-    ''' arxx, arxz, aryh, aryl, aryr and aryv feed the six column values when arvz is not 22 or 23.
+    ''' arxx, arxz, aryh, aryl, aryr and aryv feed the six column values when i계정 is not 22 or 23.
     ''' </summary>
     Private arxx As System.Collections.ArrayList
     Private arxz As System.Collections.ArrayList
@@ -434,7 +434,7 @@ Partial Public Class WONJANG
     Private aryr As System.Collections.ArrayList
     Private aryv As System.Collections.ArrayList
     ''' <summary>
-    ''' arzc, arzd, arze, arzh, arzi and arzs feed the same six columns when arvz is 22 or 23.
+    ''' arzc, arzd, arze, arzh, arzi and arzs feed the same six columns when i계정 is 22 or 23.
     ''' </summary>
     Private arzc As System.Collections.ArrayList
     Private arzd As System.Collections.ArrayList

@@ -15,7 +15,7 @@ Partial Public Class WONJANG
     ''' Each row runs through a chain of checks that can clear GB_출력. For each kept row, the yearly
     ''' tables are searched backwards for a matching sale and payment, and the results are joined
     ''' into one delimited string in Dlst. After sorting Dlst, the method defines 21 report columns
-    ''' on ascl, splits each string back into tokens, and merges consecutive rows that share tokens
+    ''' on frm출력, splits each string back into tokens, and merges consecutive rows that share tokens
     ''' 1 to 3 into one group with a running total. The connection opens only after the filter finds
     ''' rows and closes before the layout work starts.
     ''' </summary>
@@ -87,37 +87,37 @@ Partial Public Class WONJANG
                 ' CInt and CDec throw on DBNull, so these columns must hold values on every row in
                 ' the view.
                 arwk = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620108)))
-                arvo = CStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620126)))
-                arvx = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620146)))
-                arvz = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620156)))
+                s전표 = CStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620126)))
+                i순번 = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620146)))
+                i계정 = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620156)))
                 QQIN_PART = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620174)))
-                arwe = CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620192)))
-                arwg = CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620200)))
+                d행수량 = CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620192)))
+                d행단가 = CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620200)))
                 arwh = CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620214)))
                 arwi = CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620224)))
-                arwa = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620240)))
-                arwb = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620252)))
-                arwd = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620268)))
+                i거래처A = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620240)))
+                i거래처B = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620252)))
+                i사원 = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620268)))
                 idxPARTNO = ascy.DefaultView.Find(QQIN_PART)
 
                 ' GB_출력 starts True and each check below can only clear it; once it is False, the
                 ' later checks are skipped by their GB_출력 guard.
                 GB_출력 = True
                 ' When config.x사원고정 is above zero and the cfg숫자 setting reads 0, only rows whose
-                ' arwd equals config.x사원고정 are kept.
-                If GB_출력 AndAlso config.x사원고정 > 0 AndAlso cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620276), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620296), "") = 0 AndAlso arwd <> config.x사원고정 Then
+                ' i사원 equals config.x사원고정 are kept.
+                If GB_출력 AndAlso config.x사원고정 > 0 AndAlso cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620276), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620296), "") = 0 AndAlso i사원 <> config.x사원고정 Then
                     GB_출력 = False
                 End If
-                ' A row with both arwa and arwb at zero is kept only when asco is set.
-                If GB_출력 AndAlso (arwa = 0 And arwb = 0) AndAlso Not asco Then
+                ' A row with both i거래처A and i거래처B at zero is kept only when asco is set.
+                If GB_출력 AndAlso (i거래처A = 0 And i거래처B = 0) AndAlso Not asco Then
                     GB_출력 = False
                 End If
                 ' A row with QQIN_PART at zero is kept only when ascq is set.
                 If GB_출력 AndAlso QQIN_PART = 0 AndAlso Not ascq Then
                     GB_출력 = False
                 End If
-                ' A row with arwd at zero is kept only when ascp is set.
-                If GB_출력 AndAlso arwd = 0 AndAlso Not ascp Then
+                ' A row with i사원 at zero is kept only when ascp is set.
+                If GB_출력 AndAlso i사원 = 0 AndAlso Not ascp Then
                     GB_출력 = False
                 End If
 
@@ -130,17 +130,17 @@ Partial Public Class WONJANG
                 idxCUSTNO3 = -1
                 idxEMPNO = -1
 
-                ' When arvz is 99, no lookup runs and all indexes stay -1. When it is 98, only
-                ' arwa is looked up in ascx. Any other value looks up arwa, arwb and arwc, and one
-                ' hit among them is enough. For example, arvz 98 with arwa absent from ascx leaves
+                ' When i계정 is 99, no lookup runs and all indexes stay -1. When it is 98, only
+                ' i거래처A is looked up in ascx. Any other value looks up i거래처A, i거래처B and arwc, and one
+                ' hit among them is enough. For example, i계정 98 with i거래처A absent from ascx leaves
                 ' all three at -1, so the row is dropped unless asco is set.
-                If GB_출력 AndAlso (arwa > 0 Or arwb > 0) Then
-                    If arvz <> 99 Then
-                        If arvz = 98 Then
-                            idxCUSTNO = ascx.DefaultView.Find(arwa)
+                If GB_출력 AndAlso (i거래처A > 0 Or i거래처B > 0) Then
+                    If i계정 <> 99 Then
+                        If i계정 = 98 Then
+                            idxCUSTNO = ascx.DefaultView.Find(i거래처A)
                         Else
-                            idxCUSTNO = ascx.DefaultView.Find(arwa)
-                            idxCUSTNO2 = ascx.DefaultView.Find(arwb)
+                            idxCUSTNO = ascx.DefaultView.Find(i거래처A)
+                            idxCUSTNO2 = ascx.DefaultView.Find(i거래처B)
                             idxCUSTNO3 = ascx.DefaultView.Find(arwc)
                         End If
                     End If
@@ -150,8 +150,8 @@ Partial Public Class WONJANG
                 End If
 
                 ' An employee number that is missing from ascz drops the row unless ascp is set.
-                If GB_출력 AndAlso arwd > 0 Then
-                    idxEMPNO = ascz.DefaultView.Find(arwd)
+                If GB_출력 AndAlso i사원 > 0 Then
+                    idxEMPNO = ascz.DefaultView.Find(i사원)
                     If Not ascp AndAlso idxEMPNO = -1 Then
                         GB_출력 = False
                     End If
@@ -198,7 +198,7 @@ Partial Public Class WONJANG
                     ' payment match.
                     ED_DATE = CStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620616)))
                     ED_PART = QQIN_PART
-                    as판매처 = arwa
+                    as판매처 = i거래처A
                     GB_기타 = False
                     GB_판매 = False
                     GB_급여 = False
@@ -234,7 +234,7 @@ Partial Public Class WONJANG
                                 rd구분 = CInt(asdr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621080)))
                                 rd거래처 = CInt(asdr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621092)))
                                 rd단가 = CDec(asdr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621104)))
-                                ' A sale counts when the customer equals arwa and the kind is 1, 3
+                                ' A sale counts when the customer equals i거래처A and the kind is 1, 3
                                 ' or 14. GB_판매 changes only after a whole year is read, so within
                                 ' one table later matching rows overwrite earlier ones. The text
                                 ' holds the date, the kind text from MainUt.KSTR2 and the
@@ -273,7 +273,7 @@ Partial Public Class WONJANG
 
                     ' asdj and asdk are read into the line right after this call, so F원가마진계산 must run
                     ' before ED_LINE is built.
-                    F원가마진계산(ascf, arvo, arvx, arvz, QQIN_PART, arwe, arwg, arwh, arwk, asdn, asdj, asdk, True)
+                    F원가마진계산(ascf, s전표, i순번, i계정, QQIN_PART, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, True)
 
                     ' The order of the pieces here fixes the token positions read back after the
                     ' split. Tokens 1 to 3 form the group key, token 7 is summed, and tokens 5, 6
@@ -321,11 +321,11 @@ Partial Public Class WONJANG
         ' several separate groups.
         Dlst.Sort()
 
-        ' The report text, margin and default width are set on ascl before its columns are
+        ' The report text, margin and default width are set on frm출력 before its columns are
         ' defined.
-        ascl.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621598)
-        ascl.MeText양식여백 = "1.0.0.1"
-        ascl.c환경폭디폴트 = "160"
+        frm출력.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621598)
+        frm출력.MeText양식여백 = "1.0.0.1"
+        frm출력.c환경폭디폴트 = "160"
 
         ' 날짜 배열로 LIST
         Dim dtTEMP As DateTime
@@ -342,65 +342,65 @@ Partial Public Class WONJANG
 
         ' There are 21 columns. spFIELD gets one row per column, and column 20 is the last one
         ' filled, through s진료과初 + 12.
-        ascl.fpS.ColumnCount = 21
+        frm출력.fpS.ColumnCount = 21
 
         ' Each spFIELD row holds, by index, a caption in 0, a config.xxPIC value in 1 where one is
         ' set, and extra settings in 2 and 4; index 3 is left untouched here.
-        ReDim ascl.spFIELD(ascl.fpS.ColumnCount - 1, 4)
+        ReDim frm출력.spFIELD(frm출력.fpS.ColumnCount - 1, 4)
 
-        ascl.spFIELD(0, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621712) : ascl.spFIELD(0, 1) = "" : ascl.spFIELD(0, 2) = "" : ascl.spFIELD(0, 4) = ""
-        ascl.spFIELD(1, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621720) : ascl.spFIELD(1, 1) = "" : ascl.spFIELD(1, 2) = "" : ascl.spFIELD(1, 4) = ""
-        ascl.spFIELD(2, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621728) : ascl.spFIELD(2, 1) = "" : ascl.spFIELD(2, 2) = "" : ascl.spFIELD(2, 4) = ""
-        ascl.spFIELD(3, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621740) : ascl.spFIELD(3, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621752) + config.xxPICEA : ascl.spFIELD(3, 2) = "" : ascl.spFIELD(3, 4) = ""
-        ascl.spFIELD(4, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621758) : ascl.spFIELD(4, 1) = "" : ascl.spFIELD(4, 2) = "" : ascl.spFIELD(4, 4) = ""
-        ascl.spFIELD(5, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621768) : ascl.spFIELD(5, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621776) + config.xxPICEA : ascl.spFIELD(5, 2) = "" : ascl.spFIELD(5, 4) = ""
-        ascl.spFIELD(6, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621782) : ascl.spFIELD(6, 1) = "" : ascl.spFIELD(6, 2) = "" : ascl.spFIELD(6, 4) = ""
-        ascl.spFIELD(7, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621790) : ascl.spFIELD(7, 1) = "" : ascl.spFIELD(7, 2) = "" : ascl.spFIELD(7, 4) = ""
+        frm출력.spFIELD(0, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621712) : frm출력.spFIELD(0, 1) = "" : frm출력.spFIELD(0, 2) = "" : frm출력.spFIELD(0, 4) = ""
+        frm출력.spFIELD(1, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621720) : frm출력.spFIELD(1, 1) = "" : frm출력.spFIELD(1, 2) = "" : frm출력.spFIELD(1, 4) = ""
+        frm출력.spFIELD(2, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621728) : frm출력.spFIELD(2, 1) = "" : frm출력.spFIELD(2, 2) = "" : frm출력.spFIELD(2, 4) = ""
+        frm출력.spFIELD(3, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621740) : frm출력.spFIELD(3, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621752) + config.xxPICEA : frm출력.spFIELD(3, 2) = "" : frm출력.spFIELD(3, 4) = ""
+        frm출력.spFIELD(4, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621758) : frm출력.spFIELD(4, 1) = "" : frm출력.spFIELD(4, 2) = "" : frm출력.spFIELD(4, 4) = ""
+        frm출력.spFIELD(5, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621768) : frm출력.spFIELD(5, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621776) + config.xxPICEA : frm출력.spFIELD(5, 2) = "" : frm출력.spFIELD(5, 4) = ""
+        frm출력.spFIELD(6, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621782) : frm출력.spFIELD(6, 1) = "" : frm출력.spFIELD(6, 2) = "" : frm출력.spFIELD(6, 4) = ""
+        frm출력.spFIELD(7, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621790) : frm출력.spFIELD(7, 1) = "" : frm출력.spFIELD(7, 2) = "" : frm출력.spFIELD(7, 4) = ""
         ' From row 8 on, RRow counts through the remaining 13 columns, 8 to 20. s진료과初 keeps 8 as
         ' the first column for tokens 8 to 20.
         Dim RRow As Integer = 8
         Dim s진료과初 As Integer = RRow
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621798) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621798) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621812) : ascl.spFIELD(RRow, 1) = config.xxPICPR : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621812) : frm출력.spFIELD(RRow, 1) = config.xxPICPR : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621828) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621828) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621842) : ascl.spFIELD(RRow, 1) = config.xxPICPR : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621842) : frm출력.spFIELD(RRow, 1) = config.xxPICPR : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621850) : ascl.spFIELD(RRow, 1) = config.xxPICGUM : ascl.spFIELD(RRow, 2) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621862) : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621850) : frm출력.spFIELD(RRow, 1) = config.xxPICGUM : frm출력.spFIELD(RRow, 2) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621862) : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621872) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621872) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621888) : ascl.spFIELD(RRow, 1) = config.xxPICGUM : ascl.spFIELD(RRow, 2) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621900) : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621888) : frm출력.spFIELD(RRow, 1) = config.xxPICGUM : frm출력.spFIELD(RRow, 2) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621900) : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621910) : ascl.spFIELD(RRow, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621922) : ascl.spFIELD(RRow, 2) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621938) : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621910) : frm출력.spFIELD(RRow, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621922) : frm출력.spFIELD(RRow, 2) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621938) : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621948) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621948) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621958) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621958) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621968) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621968) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621976) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621976) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
         RRow = RRow + 1
-        ascl.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621984) : ascl.spFIELD(RRow, 1) = "" : ascl.spFIELD(RRow, 2) = "" : ascl.spFIELD(RRow, 4) = ""
+        frm출력.spFIELD(RRow, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621984) : frm출력.spFIELD(RRow, 1) = "" : frm출력.spFIELD(RRow, 2) = "" : frm출력.spFIELD(RRow, 4) = ""
 
         ' Three extra entries, each with an empty second part.
-        ascl.spEXTEND = {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621992), ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622000), ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622008), ""}}
+        frm출력.spEXTEND = {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621992), ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622000), ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622008), ""}}
 
 
         ' fp정의 runs only after spFIELD and spEXTEND are complete.
-        ascl.fp정의(True, True)
-        ascl.Title = ascl.Text
-        ascl.c환경폰트디폴트 = "굴림,9,Normal,ANSI_CHARSET"
+        frm출력.fp정의(True, True)
+        frm출력.Title = frm출력.Text
+        frm출력.c환경폰트디폴트 = "굴림,9,Normal,ANSI_CHARSET"
 
         ' The subtitle shows the year of asak and the year of asal joined by the separator string,
         ' with ascu as a second entry.
-        ascl.SubTitle = {YEAR4(asak) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622122) & YEAR4(asal), ascu}
+        frm출력.SubTitle = {YEAR4(asak) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622122) & YEAR4(asal), ascu}
 
         ' Reset to 0, then sized to Dlst.Count, so there is one sheet row per report line.
-        ascl.fpS.RowCount = 0
+        frm출력.fpS.RowCount = 0
 
         Dim asy As String = ""
         Dim asx As String = ""
@@ -411,7 +411,7 @@ Partial Public Class WONJANG
         Dim row_i As Integer = 0
         Dim ColPRICE As Decimal
         Dim fontBold10 As Font = New Font(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622128), 10, FontStyle.Bold, GraphicsUnit.Point)
-        With ascl
+        With frm출력
             .fpS.RowCount = Dlst.Count
 
             For i = 0 To Dlst.Count - 1
@@ -481,11 +481,11 @@ Partial Public Class WONJANG
 
                 '큰박스
                 .Cells(0, 0, .RowCount - 1, 0).Border = New LineBorder(Color.Black, 1, True, False, True, True)
-                ' ascl.pos looks up columns by caption. These ranges run across all rows, from a
+                ' frm출력.pos looks up columns by caption. These ranges run across all rows, from a
                 ' named column through "비고" (or, in the last range, "사용일자").
-                .Cells(0, ascl.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622156), True), .RowCount - 1, ascl.pos("비고", True)).HorizontalAlignment = CellHorizontalAlignment.Center
-                .Cells(0, ascl.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622180), True), .RowCount - 1, ascl.pos("비고", True)).VerticalAlignment = CellVerticalAlignment.Center
-                .Cells(0, ascl.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622204), True), .RowCount - 1, ascl.pos("사용일자", True)).VerticalAlignment = CellVerticalAlignment.Center
+                .Cells(0, frm출력.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622156), True), .RowCount - 1, frm출력.pos("비고", True)).HorizontalAlignment = CellHorizontalAlignment.Center
+                .Cells(0, frm출력.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622180), True), .RowCount - 1, frm출력.pos("비고", True)).VerticalAlignment = CellVerticalAlignment.Center
+                .Cells(0, frm출력.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622204), True), .RowCount - 1, frm출력.pos("사용일자", True)).VerticalAlignment = CellVerticalAlignment.Center
             End With
 
 

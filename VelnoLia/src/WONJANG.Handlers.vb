@@ -11,17 +11,17 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
 #Region " 내부 변수 "
     ''' <summary>
     ''' Adds the current line's values into running totals, so F현재행읽기 must already have loaded arwh,
-    ''' arwi, arwe and arvz for that line. Every call adds to the totals and nothing here resets
+    ''' arwi, d행수량 and i계정 for that line. Every call adds to the totals and nothing here resets
     ''' them.
     ''' </summary>
     Private Sub F합계누적()
         asbg += arwh : asbh += arwi : asaz += arwh : asba += arwi
-        asbj += arwe : asbc += arwe : asbq += arwe
+        asbj += d행수량 : asbc += d행수량 : asbq += d행수량
         asbn += arwh : asbp += arwi
         ' For kinds 17, 18 and 19 the combined totals subtract arwi instead of adding it. For
-        ' example, with arwh = 1000 and arwi = 100, arvz = 18 adds 900 to asbi, asbb and asbo,
-        ' while arvz = 1 adds 1100.
-        If arvz = 17 Or arvz = 18 Or arvz = 19 Then
+        ' example, with arwh = 1000 and arwi = 100, i계정 = 18 adds 900 to asbi, asbb and asbo,
+        ' while i계정 = 1 adds 1100.
+        If i계정 = 17 Or i계정 = 18 Or i계정 = 19 Then
             asbi += arwh - arwi
             asbb += arwh - arwi
             asbo += arwh - arwi
@@ -33,13 +33,13 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     End Sub
     ''' <summary>
     ''' Returns cost, margin and margin rate through ByRef arguments. The work runs only when
-    ''' forceCalc is set or the print field list ascl.spFIELD holds one of the three MISORIK fields.
+    ''' forceCalc is set or the print field list frm출력.spFIELD holds one of the three MISORIK fields.
     ''' When the work is skipped, or the trade kind is not listed, margin and marginRate become zero
     ''' and cost keeps whatever the caller passed in.
     ''' </summary>
     Private Sub F원가마진계산(ByVal datePrice As CDatePrice, ByVal code As String, ByVal itemId As Integer, ByVal tradeKind As Integer, ByVal priceKind As Integer, ByVal qty As Decimal, ByVal price As Decimal, ByVal amount As Decimal, ByVal branch As Integer, ByRef cost As Decimal, _
             ByRef margin As Decimal, ByRef marginRate As Decimal, Optional ByVal forceCalc As Boolean = False)
-        If forceCalc OrElse (util.HSCAN(ascl.spFIELD, "MISORIK") > -1 Or util.HSCAN(ascl.spFIELD, "MISORIK1") > -1 Or util.HSCAN(ascl.spFIELD, "MISORIK2") > -1) Then
+        If forceCalc OrElse (util.HSCAN(frm출력.spFIELD, "MISORIK") > -1 Or util.HSCAN(frm출력.spFIELD, "MISORIK1") > -1 Or util.HSCAN(frm출력.spFIELD, "MISORIK2") > -1) Then
             ' Only trade kinds 1, 3, 19 and 22 get a computed margin. Every other kind falls
             ' through to zero.
             Dim tradeKinds() As Integer = {1, 3, 19, 22}
@@ -72,15 +72,15 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
         End If
     End Sub
     ''' <summary>
-    ''' Tests whether cGET lies in a slip-number range that starts at arvt and ends arwe numbers
-    ''' later. The cBIGO argument is replaced by the trimmed, upper-cased arvt before use, and cGET
+    ''' Tests whether cGET lies in a slip-number range that starts at s적요 and ends d행수량 numbers
+    ''' later. The cBIGO argument is replaced by the trimmed, upper-cased s적요 before use, and cGET
     ''' is upper-cased so the comparison ignores case.
     ''' </summary>
     Public Function SNFIND(ByVal cGET As String, ByVal cBIGO As String) As Boolean
         Dim 전표번호기호첫번째위치, 검색길이, i As Integer, cDUMP, cSRC의기호 As String
         검색길이 = util.LEN(cGET)
         cGET = cGET.ToUpper
-        cBIGO = util.TRIM(arvt).ToUpper()
+        cBIGO = util.TRIM(s적요).ToUpper()
         If util.EMPTY(cBIGO) Or util.EMPTY(cGET) Then Return False
         전표번호기호첫번째위치 = 0
         ' Walks back from the last character while characters are digits, so the position ends at
@@ -95,10 +95,10 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
         ' A start value with no trailing digits has no number to extend, so nothing matches.
         If 전표번호기호첫번째위치 = 0 Then Return False
         cSRC의기호 = util.drLEFT(cBIGO, 전표번호기호첫번째위치 - 1)
-        ' Builds the range end as the same prefix plus (suffix + arwe), zero-padded to the
-        ' suffix's original width. For example, arvt "AB0010" with arwe 5 gives "AB0015", and then
+        ' Builds the range end as the same prefix plus (suffix + d행수량), zero-padded to the
+        ' suffix's original width. For example, s적요 "AB0010" with d행수량 5 gives "AB0015", and then
         ' "AB0012" falls between the two by string comparison.
-        cDUMP = cSRC의기호 & util.STRZERO(Val(util.SUBS(cBIGO, 전표번호기호첫번째위치, 10000000)) + arwe, util.LEN(cBIGO) - util.LEN(cSRC의기호))
+        cDUMP = cSRC의기호 & util.STRZERO(Val(util.SUBS(cBIGO, 전표번호기호첫번째위치, 10000000)) + d행수량, util.LEN(cBIGO) - util.LEN(cSRC의기호))
         If cGET >= cBIGO And cGET <= cDUMP Then
             Return True
         Else
@@ -260,23 +260,23 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' </summary>
     Private Sub F현재행읽기(ByVal index As Integer)
         arwk = arwy(index)
-        arvo = CType(arwu(index), System.String)
-        arwa = arxa(index)
-        arvw = arxb(index)
-        arwb = arxd(index)
+        s전표 = CType(arwu(index), System.String)
+        i거래처A = arxa(index)
+        i품목 = arxb(index)
+        i거래처B = arxd(index)
 
-        arvt = CType(arwv(index), System.String)
+        s적요 = CType(arwv(index), System.String)
         arvu = CType(arww(index), System.String)
         arvv = CType(arwx(index), System.String)
 
-        arvz = arwz(index)
-        arwe = arxh(index)
+        i계정 = arwz(index)
+        d행수량 = arxh(index)
         arwf = arxi(index)
-        arwg = arxj(index)
+        d행단가 = arxj(index)
         arwh = arxk(index)
         arwi = arxl(index)
-        arvx = arxe(index)
-        arwd = arxc(index)
+        i순번 = arxe(index)
+        i사원 = arxc(index)
         arvy = arxf(index)
     End Sub
     ''' <summary>

@@ -135,15 +135,15 @@ Partial Public Class WONJANG
                 Case -3
                     sub조인조건 = "AND ( "
                     For i = 0 To asag.Length - 1
-                        arvz = CInt(Val(drLEFT(lst계정.Items(asag(i)), 2)))
+                        i계정 = CInt(Val(drLEFT(lst계정.Items(asag(i)), 2)))
                         If Not sub조인조건 = "AND ( " Then
                             sub조인조건 = sub조인조건 & " OR "
                         End If
-                        sub조인조건 &= "K.계정 = " & arvz
-                        If ck제조전표부품표시.Checked And arvz = 15 Then
+                        sub조인조건 &= "K.계정 = " & i계정
+                        If ck제조전표부품표시.Checked And i계정 = 15 Then
                             asdc = True
                         End If
-                        If ck제조전표부품표시.Checked And (arvz = 16 Or arvz = 20) Then
+                        If ck제조전표부품표시.Checked And (i계정 = 16 Or i계정 = 20) Then
                             asdd = True
                         End If
                     Next
@@ -476,36 +476,36 @@ Partial Public Class WONJANG
         For ir = 0 To asda.Count - 1
             arwp += 1
             row = asda.Item(ir)
-            arvo = row.Item("전표")
-            arvx = row.Item("순번")
+            s전표 = row.Item("전표")
+            i순번 = row.Item("순번")
             arwk = row.Item("D")
-            arvz = row.Item("K계정")
-            arwa = row.Item("거래처A")
-            arvw = row.Item("품목")
-            arwb = row.Item("거래처B")
-            arwd = row.Item("사원")
-            arvt = row.Item("로트")
-            arwe = row.Item("수량")
-            arwg = row.Item("단가")
+            i계정 = row.Item("K계정")
+            i거래처A = row.Item("거래처A")
+            i품목 = row.Item("품목")
+            i거래처B = row.Item("거래처B")
+            i사원 = row.Item("사원")
+            s적요 = row.Item("로트")
+            d행수량 = row.Item("수량")
+            d행단가 = row.Item("단가")
             arwi = row.Item("금액")
             arwc = row.Item("거래처C")
             row = Nothing
 
             tf = True
             If ascg.is지점고정 Or arws = 2 Then
-                If ascg.al거래처코드.IndexOf(arwa) > -1 Or ascg.al거래처코드.IndexOf(arwb) > -1 Or ascg.al사원코드.IndexOf(arwd) > -1 Then
+                If ascg.al거래처코드.IndexOf(i거래처A) > -1 Or ascg.al거래처코드.IndexOf(i거래처B) > -1 Or ascg.al사원코드.IndexOf(i사원) > -1 Then
                 Else
                     tf = False
                 End If
             Else
                 If arws = 1 Then
-                    If ASCAN(New Integer() {19, 20, 22, 23, 26, 27, 28, 31, 98}, arvz) > -1 Then
+                    If ASCAN(New Integer() {19, 20, 22, 23, 26, 27, 28, 31, 98}, i계정) > -1 Then
                         tf = False
                     End If
                 End If
                 If arws = 3 Then
-                    If ASCAN(New Integer() {19, 20, 22, 23, 26, 27, 28, 31, 98}, arvz) <> -1 Then
-                        If ascg.al거래처코드.IndexOf(arwa) > -1 Or ascg.al거래처코드.IndexOf(arwb) > -1 Or ascg.al사원코드.IndexOf(arwd) > -1 Then
+                    If ASCAN(New Integer() {19, 20, 22, 23, 26, 27, 28, 31, 98}, i계정) <> -1 Then
+                        If ascg.al거래처코드.IndexOf(i거래처A) > -1 Or ascg.al거래처코드.IndexOf(i거래처B) > -1 Or ascg.al사원코드.IndexOf(i사원) > -1 Then
                         Else
                             tf = False
                         End If
@@ -514,7 +514,7 @@ Partial Public Class WONJANG
             End If
             If tf AndAlso config.x사원고정 > 0 Then
                 If cfg숫자("사원", "전표", "") = 0 Then
-                    If arwd <> config.x사원고정 Then
+                    If i사원 <> config.x사원고정 Then
                         tf = False
                     End If
                 End If
@@ -526,19 +526,19 @@ Partial Public Class WONJANG
             End If
 
             If tf Then
-                If arwa = 0 And arwb = 0 AndAlso asco = False Then
+                If i거래처A = 0 And i거래처B = 0 AndAlso asco = False Then
                     tf = False
                 End If
             End If
 
             If tf Then
-                If arvw = 0 AndAlso ascq = False Then
+                If i품목 = 0 AndAlso ascq = False Then
                     tf = False
                 End If
             End If
 
             If tf Then
-                If arwd = 0 AndAlso ascp = False Then
+                If i사원 = 0 AndAlso ascp = False Then
                     tf = False
                 End If
             End If
@@ -571,13 +571,13 @@ Partial Public Class WONJANG
                 End If
             End If
 
-            If asdc And arvz = 99 Then
+            If asdc And i계정 = 99 Then
                 Dim tf계산 As Boolean
                 tf계산 = False
-                asdb.RowFilter = "전표 = '" & arvo & "' AND 순번 = " & arvx & ""
+                asdb.RowFilter = "전표 = '" & s전표 & "' AND 순번 = " & i순번 & ""
                 For jr = 0 To asdb.Count - 1
                     Dim intBYNO As Integer = asdb.Item(jr).Item("K계정")
-                    If drAT("제조" & intBYNO & ",", arvt, False) > 0 Then
+                    If drAT("제조" & intBYNO & ",", s적요, False) > 0 Then
                         tf계산 = True
                         Exit For
                     End If
@@ -586,13 +586,13 @@ Partial Public Class WONJANG
                     tf = False
                 End If
             End If
-            If asdd And arvz = 98 Then
+            If asdd And i계정 = 98 Then
                 Dim tf계산 As Boolean
                 tf계산 = False
-                asdb.RowFilter = "전표 = '" & arvo & "' AND 순번 = " & arvx & ""
+                asdb.RowFilter = "전표 = '" & s전표 & "' AND 순번 = " & i순번 & ""
                 For jr = 0 To asdb.Count - 1
                     Dim intBYNO As Integer = asdb.Item(jr).Item("K계정")
-                    If drAT("제조" & intBYNO & ",", arvt, False) > 0 Then
+                    If drAT("제조" & intBYNO & ",", s적요, False) > 0 Then
                         tf계산 = True
                         Exit For
                     End If
@@ -603,23 +603,23 @@ Partial Public Class WONJANG
             End If
 
             If asay = -4 Then '장부금액 + 관리비 일때 - 쿼리로 조회되는 것은 항목만 정리되는 것이다 계정별 정리와 관련해서는 아래에서 다시한다
-                If ASCAN(New Integer() {11, 12, 29, 30}, arvz) > -1 Then
+                If ASCAN(New Integer() {11, 12, 29, 30}, i계정) > -1 Then
                     If rd관리비선택.Checked Then
-                        If arwe = ILUTIL.BI계정변환(asah, False) Or arwg = ILUTIL.BI계정변환(asah, False) Then
-                        ElseIf ILUTIL.BI계정변환(asah, False) = 253 And (arvz = 11 Or arvz = 12) And arwi <> 0 Then
+                        If d행수량 = ILUTIL.BI계정변환(asah, False) Or d행단가 = ILUTIL.BI계정변환(asah, False) Then
+                        ElseIf ILUTIL.BI계정변환(asah, False) = 253 And (i계정 = 11 Or i계정 = 12) And arwi <> 0 Then
                         Else
                             tf = False
                         End If
                     Else
-                        If ILUTIL.is경비계정(CInt(arwe)) Or ILUTIL.is경비계정(CInt(arwg)) Then
-                        ElseIf (arvz = 11 Or arvz = 12) And arwi <> 0 Then
+                        If ILUTIL.is경비계정(CInt(d행수량)) Or ILUTIL.is경비계정(CInt(d행단가)) Then
+                        ElseIf (i계정 = 11 Or i계정 = 12) And arwi <> 0 Then
                         Else
                             tf = False
                         End If
                     End If
                 End If
-                If ASCAN(New Integer() {7, 8}, arvz) > -1 AndAlso rd관리비선택.Checked Then
-                    If arwe = asah Then
+                If ASCAN(New Integer() {7, 8}, i계정) > -1 AndAlso rd관리비선택.Checked Then
+                    If d행수량 = asah Then
                     Else
                         tf = False
                     End If
@@ -628,13 +628,13 @@ Partial Public Class WONJANG
 
             Dim idxF거래처, idxA거래처, idxB거래처코드, idxF사원, idxF품목, idxS품목 As Integer
             idxF거래처 = -1 : idxF품목 = -1 : idxS품목 = -1 : idxA거래처 = -1 : idxB거래처코드 = -1 : idxF사원 = -1
-            If tf AndAlso (arwa > 0 Or arwb > 0) Then
-                If arvz = 99 Then
-                ElseIf arvz = 98 Then
-                    idxF거래처 = ascx.DefaultView.Find(arwa)
+            If tf AndAlso (i거래처A > 0 Or i거래처B > 0) Then
+                If i계정 = 99 Then
+                ElseIf i계정 = 98 Then
+                    idxF거래처 = ascx.DefaultView.Find(i거래처A)
                 Else
-                    idxF거래처 = ascx.DefaultView.Find(arwa)
-                    idxA거래처 = ascx.DefaultView.Find(arwb)
+                    idxF거래처 = ascx.DefaultView.Find(i거래처A)
+                    idxA거래처 = ascx.DefaultView.Find(i거래처B)
                     idxB거래처코드 = ascx.DefaultView.Find(arwc)
                 End If
                 If asco = False AndAlso idxF거래처 = -1 AndAlso idxA거래처 = -1 AndAlso idxB거래처코드 = -1 Then
@@ -642,20 +642,20 @@ Partial Public Class WONJANG
                 End If
             End If
 
-            If tf AndAlso arwd > 0 Then
-                idxF사원 = ascz.DefaultView.Find(arwd) '<<PBM 2010 09 06>>
+            If tf AndAlso i사원 > 0 Then
+                idxF사원 = ascz.DefaultView.Find(i사원) '<<PBM 2010 09 06>>
                 If ascp = False AndAlso idxF사원 = -1 Then
                     tf = False
                 End If
             End If
 
-            If tf AndAlso arvw > 0 Then
-                idxF품목 = ascy.DefaultView.Find(arvw)
+            If tf AndAlso i품목 > 0 Then
+                idxF품목 = ascy.DefaultView.Find(i품목)
                 If idxF품목 > -1 Then
                     Dim rofm As DataRowView
                     rofm = asda.Item(ir)
                     arwj = rofm.Item("품목분류")
-                    If Not PART_FOUND(arvw, arwj) Then tf = False
+                    If Not PART_FOUND(i품목, arwj) Then tf = False
                     tf = tf AndAlso (ck상품.Checked AndAlso (rofm.Item("품목속성") <= 0 OrElse rofm.Item("품목속성") > 5) OrElse
                         ck제품.Checked AndAlso rofm.Item("품목속성") = 1 OrElse
                         ck원재료.Checked AndAlso rofm.Item("품목속성") = 2 OrElse
@@ -668,8 +668,8 @@ Partial Public Class WONJANG
                         ck영세.Checked AndAlso rofm.Item("품목부가세") = 3)
                     rofm = Nothing
                 End If
-                If arvz = 98 Or arvz = 99 Then
-                    idxS품목 = ascy.DefaultView.Find(arwb)
+                If i계정 = 98 Or i계정 = 99 Then
+                    idxS품목 = ascy.DefaultView.Find(i거래처B)
                     If ascq = False AndAlso idxF품목 = -1 AndAlso idxS품목 = -1 Then tf = False
                 ElseIf ascq = False AndAlso idxF품목 = -1 Then
                     tf = False
@@ -741,7 +741,7 @@ Partial Public Class WONJANG
                     arzw.Add(0) : arzx.Add(0) : arzy.Add(0) : arzz.Add(0) : asaa.Add(0) : asab.Add(0) : asac.Add(0)
                 End If
                 If idxA거래처 > -1 Then
-                    arxd.Add(arwb)
+                    arxd.Add(i거래처B)
                     arzc.Add(NullToStr(ro.Item("약칭")))
                     arzd.Add(NullToStr(ro.Item("E_MAIL")))
                     arzp.Add(NullToNum(ro.Item("재고량")))
@@ -774,27 +774,27 @@ Partial Public Class WONJANG
                     arzu.Add("") : arzl.Add("") : arzm.Add("")
                     arxw.Add(ro.Item("품명") + "/" + ro.Item("규격"))
 
-                ElseIf arwb > 0 Then '090810 - excel 23,일력에서...
-                    arxd.Add(arwb)
-                    arzc.Add(DBUtil.GuraeRead("약칭", arwb, False, False))
-                    arzd.Add(DBUtil.GuraeRead("E_MAIL", arwb, False, False))
-                    arzp.Add(DBUtil.GuraeRead("재고량", arwb, False, False))
-                    arze.Add(NullToStr(DBUtil.GuraeRead("비고", arwb, False, False)))
-                    arzh.Add(NullToStr(DBUtil.GuraeRead("건강1", arwb, False, False)))
-                    arzf.Add(NullToStr(DBUtil.GuraeRead("사업자번호", arwb, False, False)))
-                    arzg.Add(NullToStr(DBUtil.GuraeRead("주민번호", arwb, False, False)))
-                    aryu.Add(NullToStr(DBUtil.GuraeRead("인터넷ID", arwb, False, False)))
-                    arzi.Add(NullToStr(DBUtil.GuraeRead("출고관리1", arwb, False, False)))
-                    arzj.Add(NullToStr(DBUtil.GuraeRead("출고관리2", arwb, False, False)))
-                    arzk.Add(NullToStr(DBUtil.GuraeRead("출고관리3", arwb, False, False)))
-                    arzn.Add(NullToStr(DBUtil.GuraeRead("출고관리6", arwb, False, False)))
-                    arzo.Add(NullToStr(DBUtil.GuraeRead("출고관리7", arwb, False, False)))
-                    arzr.Add(NullToStr(DBUtil.GuraeRead("거래처건강3", arwb, False, False)))
-                    arzs.Add(NullToStr(DBUtil.GuraeRead("거래처건강4", arwb, False, False)))
-                    arzt.Add(NullToStr(DBUtil.GuraeRead("거래처건강5", arwb, False, False)))
-                    arzu.Add(NullToStr(DBUtil.GuraeRead("거래처건강6", arwb, False, False)))
-                    arzl.Add(NullToStr(DBUtil.GuraeRead("거래처건강7", arwb, False, False)))
-                    arzm.Add(NullToStr(DBUtil.GuraeRead("거래처건강8", arwb, False, False)))
+                ElseIf i거래처B > 0 Then '090810 - excel 23,일력에서...
+                    arxd.Add(i거래처B)
+                    arzc.Add(DBUtil.GuraeRead("약칭", i거래처B, False, False))
+                    arzd.Add(DBUtil.GuraeRead("E_MAIL", i거래처B, False, False))
+                    arzp.Add(DBUtil.GuraeRead("재고량", i거래처B, False, False))
+                    arze.Add(NullToStr(DBUtil.GuraeRead("비고", i거래처B, False, False)))
+                    arzh.Add(NullToStr(DBUtil.GuraeRead("건강1", i거래처B, False, False)))
+                    arzf.Add(NullToStr(DBUtil.GuraeRead("사업자번호", i거래처B, False, False)))
+                    arzg.Add(NullToStr(DBUtil.GuraeRead("주민번호", i거래처B, False, False)))
+                    aryu.Add(NullToStr(DBUtil.GuraeRead("인터넷ID", i거래처B, False, False)))
+                    arzi.Add(NullToStr(DBUtil.GuraeRead("출고관리1", i거래처B, False, False)))
+                    arzj.Add(NullToStr(DBUtil.GuraeRead("출고관리2", i거래처B, False, False)))
+                    arzk.Add(NullToStr(DBUtil.GuraeRead("출고관리3", i거래처B, False, False)))
+                    arzn.Add(NullToStr(DBUtil.GuraeRead("출고관리6", i거래처B, False, False)))
+                    arzo.Add(NullToStr(DBUtil.GuraeRead("출고관리7", i거래처B, False, False)))
+                    arzr.Add(NullToStr(DBUtil.GuraeRead("거래처건강3", i거래처B, False, False)))
+                    arzs.Add(NullToStr(DBUtil.GuraeRead("거래처건강4", i거래처B, False, False)))
+                    arzt.Add(NullToStr(DBUtil.GuraeRead("거래처건강5", i거래처B, False, False)))
+                    arzu.Add(NullToStr(DBUtil.GuraeRead("거래처건강6", i거래처B, False, False)))
+                    arzl.Add(NullToStr(DBUtil.GuraeRead("거래처건강7", i거래처B, False, False)))
+                    arzm.Add(NullToStr(DBUtil.GuraeRead("거래처건강8", i거래처B, False, False)))
 
                     arxw.Add("")
                 Else
@@ -898,13 +898,13 @@ Partial Public Class WONJANG
         End If
 
         If cfgRead(양식base환경, "", "") <> "" And config.MAINWORK <> "TEK" Then
-            ascl.Text = util.TRIM(cfgRead(양식base환경, "", ""))
+            frm출력.Text = util.TRIM(cfgRead(양식base환경, "", ""))
         Else
-            ascl.Text = STRT(Text, "연속조회-", "")
+            frm출력.Text = STRT(Text, "연속조회-", "")
         End If
 
         양식 = cfgRead(양식번호환경, "", "")
-        ascl.c환경폭디폴트 = "5"
+        frm출력.c환경폭디폴트 = "5"
         If Val(SUBS(양식, 1, 2)) = 0 Or config.MAINWORK = "TEK" Then
             '기본양식일 때 거래원장 항목증가분을 쩜찍는다... 외부양식은 그 양식에 맞게 구성해서 제공
             Dim s감초거래처 As String = "NS" & drSTR(util.LEN(config.xxPICEA), 2) & "0" & drSTR(util.LEN(config.xxPICPR), 2)
@@ -915,11 +915,11 @@ Partial Public Class WONJANG
             양식 = "00" & "34505"
         ElseIf ck이력제.Checked AndAlso (cb이력제.SelectedIndex = 1 Or cb이력제.SelectedIndex = 6 Or cb이력제.SelectedIndex = 7) Then
             양식 = "00000000000"
-            ascl.c환경폭디폴트 = "5"
+            frm출력.c환경폭디폴트 = "5"
             rd건별처리.Checked = False
         ElseIf ck이력제.Checked AndAlso cb이력제.SelectedIndex = 2 Then
             양식 = "00034502002"
-            ascl.c환경폭디폴트 = "5"
+            frm출력.c환경폭디폴트 = "5"
             rd건별처리.Checked = False
         End If
 
@@ -940,40 +940,40 @@ Partial Public Class WONJANG
             arNO(i, 4) = ar품목fm(cc, 4) '자료
             arNO(i, 5) = ar품목fm(cc, 5) '형식
         Next
-        ascl.spFIELD = New String(칼럼수, 4) {}
-        ascl.spFIELD(0, 0) = "순번"
-        ascl.spFIELD(0, 1) = ""
-        ascl.spFIELD(0, 2) = ""
+        frm출력.spFIELD = New String(칼럼수, 4) {}
+        frm출력.spFIELD(0, 0) = "순번"
+        frm출력.spFIELD(0, 1) = ""
+        frm출력.spFIELD(0, 2) = ""
         For i = 1 To 칼럼수
-            ascl.spFIELD(i, 0) = STRT(arNO(i, 1), "연속조회", "")
+            frm출력.spFIELD(i, 0) = STRT(arNO(i, 1), "연속조회", "")
             If i = 1 Then
-                ascl.spFIELD(i, 1) = ""
+                frm출력.spFIELD(i, 1) = ""
             Else
-                ascl.spFIELD(i, 1) = arNO(i, 4)
+                frm출력.spFIELD(i, 1) = arNO(i, 4)
             End If
-            ascl.spFIELD(i, 2) = arNO(i, 5)
+            frm출력.spFIELD(i, 2) = arNO(i, 5)
 
-            ascl.spFIELD(i, 4) = arNO(i, 0) '양식 칼럼수 index
+            frm출력.spFIELD(i, 4) = arNO(i, 0) '양식 칼럼수 index
         Next i
-        ascl.F항목변경값불러오기(양식번호환경, 1)
-        ascl.spEXTEND = New String(,) {{"", ""}, {"", ""}, {"", ""}}
-        ascl.fp정의(True, True)
+        frm출력.F항목변경값불러오기(양식번호환경, 1)
+        frm출력.spEXTEND = New String(,) {{"", ""}, {"", ""}, {"", ""}}
+        frm출력.fp정의(True, True)
         If cfgRead(양식base환경, "", "") <> "" And config.MAINWORK <> "TEK" Then
-            ascl.Text = util.TRIM(cfgRead(양식base환경, "", ""))
+            frm출력.Text = util.TRIM(cfgRead(양식base환경, "", ""))
         Else
-            ascl.Text = STRT(Text, "연속조회-", "")
+            frm출력.Text = STRT(Text, "연속조회-", "")
         End If
-        If p외부제목 <> "" Then ascl.Text = p외부제목
-        If is브라인드 Then ascl.fpS.Columns(0).Visible = False
-        ascl.Title = ascl.Text
-        ascl.c환경폰트디폴트 = "9"
+        If p외부제목 <> "" Then frm출력.Text = p외부제목
+        If is브라인드 Then frm출력.fpS.Columns(0).Visible = False
+        frm출력.Title = frm출력.Text
+        frm출력.c환경폰트디폴트 = "9"
 
-        ascl.is복수공급자로표시 = True
+        frm출력.is복수공급자로표시 = True
         If ck개별거래처.Checked And asbw > 0 Then
-            ascl.p이메일거래처 = asbw
-            ascl.p상호 = CStr(DBUtil.GuraeRead("상호", asbw, False, False))
-            ascl.p휴대폰 = CStr(DBUtil.GuraeRead("휴대폰", asbw, False, False))
-            ascl.c팩스번호 = CStr(DBUtil.GuraeRead("팩스번호", asbw, False, False))
+            frm출력.p이메일거래처 = asbw
+            frm출력.p상호 = CStr(DBUtil.GuraeRead("상호", asbw, False, False))
+            frm출력.p휴대폰 = CStr(DBUtil.GuraeRead("휴대폰", asbw, False, False))
+            frm출력.c팩스번호 = CStr(DBUtil.GuraeRead("팩스번호", asbw, False, False))
         End If
 
         Dim str지점 As String = ""
@@ -983,23 +983,23 @@ Partial Public Class WONJANG
             str지점 = JIG_NAME_PR(arws, arwt) & " = 지점"
         End If
         If p외부제목SubTitle = "" Then
-            ascl.SubTitle = New String() {
+            frm출력.SubTitle = New String() {
                 YEAR4(asak) & " ~ " & YEAR4(asal),
                 str지점 & " " & StrIF(asay = 7 Or asay = 8 Or asay = -4, " " & StrIF(rd관리비선택.Checked, BISTR(asah, 1, 0, ""), " "), "") & " " & asar,
                 asct & " ~ " & ascu & " " & ascv}
         Else
-            ascl.SubTitle = New String() {p외부제목SubTitle}
+            frm출력.SubTitle = New String() {p외부제목SubTitle}
         End If
-        asbz = 0
+        i현재행 = 0
 
         '미수잔고: FORM의 마감보정 & 미수잔고증가
-        ascl.fpS.RowCount = 0
+        frm출력.fpS.RowCount = 0
 
-        If util.HSCAN(ascl.spFIELD, "미수잔고증가") > -1 Or util.HSCAN(ascl.spFIELD, "미수잔고") > -1 Or util.HSCAN(ascl.spFIELD, "자기지점미수누적") > -1 Then
+        If util.HSCAN(frm출력.spFIELD, "미수잔고증가") > -1 Or util.HSCAN(frm출력.spFIELD, "미수잔고") > -1 Or util.HSCAN(frm출력.spFIELD, "자기지점미수누적") > -1 Then
             ascf = New CDatePrice(asde, asak, asal)
         End If
 
-        If ascl.pos체크("거래처전용", False) > -1 Then
+        If frm출력.pos체크("거래처전용", False) > -1 Then
             '버그 WHERE ( F.거래처 IN ( 1, 2, 3 ) ) AND ( F.거래처 IN ( 1, 9, 5 ) ) 으로 인해
             '같은 거래처로 조회됨다 이 스크립트 조건의 유일한 거래처지정임다
             asdf = New OleDbDataAdapter("SELECT 코드, 지점 FROM 거래처", asde)
@@ -1011,71 +1011,71 @@ Partial Public Class WONJANG
         asbv = "필살"
         '전표순번 중복자료제거
 
-        While asbz <= arwu.Count - 1
+        While i현재행 <= arwu.Count - 1
             arwp += 1
-            F현재행읽기(asbz)
+            F현재행읽기(i현재행)
 
-            lgr.Add(arvo & drSTR(arvx, 6))
+            lgr.Add(s전표 & drSTR(i순번, 6))
 
-            ascl.fpS.RowCount += 1
-            i = ascl.fpS.RowCount - 1
+            frm출력.fpS.RowCount += 1
+            i = frm출력.fpS.RowCount - 1
 
             F원장행채우기(asde, i)
 
-            asbz += 1
+            i현재행 += 1
         End While
         asde.Close()
 
         If ck이력제.Checked AndAlso (cb이력제.SelectedIndex = 1 Or cb이력제.SelectedIndex = 6) Then
             If config.svFJEJO = 2 Then
-                ascl.fpS.ColumnCount = 14
+                frm출력.fpS.ColumnCount = 14
             End If
         ElseIf ck이력제.Checked AndAlso cb이력제.SelectedIndex = 7 Then
-            ascl.fpS.ColumnCount = 7
+            frm출력.fpS.ColumnCount = 7
 
         ElseIf ck이력제.Checked AndAlso cb이력제.SelectedIndex = 2 Then
 
         Else
             If ck구분선표시.Checked And lgr.Count > 1 Then
                 asbv = lgr.Item(0)
-                For i = 1 To ascl.fpS.RowCount - 1
+                For i = 1 To frm출력.fpS.RowCount - 1
                     If asbv <> lgr.Item(i) Then
-                        ascl.fpS.Cells(i - 1, 0, i - 1, ascl.fpS.ColumnCount - 1).Border = New LineBorder(System.Drawing.Color.Black, 1, False, False, False, True)
+                        frm출력.fpS.Cells(i - 1, 0, i - 1, frm출력.fpS.ColumnCount - 1).Border = New LineBorder(System.Drawing.Color.Black, 1, False, False, False, True)
                         asbv = lgr.Item(i)
                     End If
                 Next
             End If
             If config.XDB = "SQL" And ck소비가기준체크.Checked Then
                 Dim strB As String = ""
-                For i = 0 To ascl.fpS.RowCount - 1
-                    If ascl.fpS.Rows(i).Visible Then
-                        strB = ascl.fpS.Cells(i, ascl.pos("전표", True)).Text & ascl.fpS.Cells(i, ascl.pos("순번", True)).Text & ascl.fpS.Cells(i, ascl.pos("계정", True)).Text & ascl.fpS.Cells(i, ascl.pos("내역", True)).Text
-                        For j As Integer = ascl.fpS.RowCount - 1 To i + 1 Step -1
-                            If strB = ascl.fpS.Cells(j, ascl.pos("전표", True)).Text & ascl.fpS.Cells(j, ascl.pos("순번", True)).Text & ascl.fpS.Cells(j, ascl.pos("계정", True)).Text & ascl.fpS.Cells(j, ascl.pos("내역", True)).Text Then
-                                ascl.fpS.Rows(j).Visible = False
+                For i = 0 To frm출력.fpS.RowCount - 1
+                    If frm출력.fpS.Rows(i).Visible Then
+                        strB = frm출력.fpS.Cells(i, frm출력.pos("전표", True)).Text & frm출력.fpS.Cells(i, frm출력.pos("순번", True)).Text & frm출력.fpS.Cells(i, frm출력.pos("계정", True)).Text & frm출력.fpS.Cells(i, frm출력.pos("내역", True)).Text
+                        For j As Integer = frm출력.fpS.RowCount - 1 To i + 1 Step -1
+                            If strB = frm출력.fpS.Cells(j, frm출력.pos("전표", True)).Text & frm출력.fpS.Cells(j, frm출력.pos("순번", True)).Text & frm출력.fpS.Cells(j, frm출력.pos("계정", True)).Text & frm출력.fpS.Cells(j, frm출력.pos("내역", True)).Text Then
+                                frm출력.fpS.Rows(j).Visible = False
                             End If
                         Next
                     End If
-                    If i >= ascl.fpS.RowCount - 1 Then Exit For
+                    If i >= frm출력.fpS.RowCount - 1 Then Exit For
                 Next
             End If
             If asak = asal Then
-                ascl.P일계월계(ascl.fpS, ck건계출력.Checked, False, False, 0, ck한건소계표시.Checked, True)
+                frm출력.P일계월계(frm출력.fpS, ck건계출력.Checked, False, False, 0, ck한건소계표시.Checked, True)
             ElseIf drLEFT(asak, 5) = drLEFT(asal, 5) Then
-                ascl.P일계월계(ascl.fpS, ck건계출력.Checked, ck일계출력.Checked, False, 0, ck한건소계표시.Checked, True)
+                frm출력.P일계월계(frm출력.fpS, ck건계출력.Checked, ck일계출력.Checked, False, 0, ck한건소계표시.Checked, True)
             Else
-                ascl.P일계월계(ascl.fpS, ck건계출력.Checked, ck일계출력.Checked, ck월계출력.Checked, 0, ck한건소계표시.Checked, True)
+                frm출력.P일계월계(frm출력.fpS, ck건계출력.Checked, ck일계출력.Checked, ck월계출력.Checked, 0, ck한건소계표시.Checked, True)
             End If
 
-            If util.HSCAN(ascl.spFIELD, "수량") > -1 And util.HSCAN(ascl.spFIELD, "단가") > -1 And util.HSCAN(ascl.spFIELD, "금액") > -1 Then
-                For i = 0 To ascl.fpS.RowCount - 1
-                    If drLEFT(ascl.fpS.Cells(i, 0).Text, 2) = "11" Or drLEFT(ascl.fpS.Cells(i, 0).Text, 2) = "12" Or drLEFT(ascl.fpS.Cells(i, 0).Text, 2) = "29" Or drLEFT(ascl.fpS.Cells(i, 0).Text, 2) = "30" Then
-                        Dim dbl수량 As Decimal = drVAL(ascl.fpS.Cells(i, ascl.pos("수량", True)).Text, True)
-                        Dim dbl단가 As Decimal = drVAL(ascl.fpS.Cells(i, ascl.pos("금액", True)).Text, True)
+            If util.HSCAN(frm출력.spFIELD, "수량") > -1 And util.HSCAN(frm출력.spFIELD, "단가") > -1 And util.HSCAN(frm출력.spFIELD, "금액") > -1 Then
+                For i = 0 To frm출력.fpS.RowCount - 1
+                    If drLEFT(frm출력.fpS.Cells(i, 0).Text, 2) = "11" Or drLEFT(frm출력.fpS.Cells(i, 0).Text, 2) = "12" Or drLEFT(frm출력.fpS.Cells(i, 0).Text, 2) = "29" Or drLEFT(frm출력.fpS.Cells(i, 0).Text, 2) = "30" Then
+                        Dim dbl수량 As Decimal = drVAL(frm출력.fpS.Cells(i, frm출력.pos("수량", True)).Text, True)
+                        Dim dbl단가 As Decimal = drVAL(frm출력.fpS.Cells(i, frm출력.pos("금액", True)).Text, True)
                         If dbl수량 <> 0 Then
-                            ascl.fpS.Cells(i, ascl.pos("단가", True)).Text = TRA((dbl단가 / ABS(dbl수량)) * 100, "", "", -1, -1)
+                            frm출력.fpS.Cells(i, frm출력.pos("단가", True)).Text = TRA((dbl단가 / ABS(dbl수량)) * 100, "", "", -1, -1)
                         Else
-                            ascl.fpS.Cells(i, ascl.pos("단가", True)).Text = TRA(0, "", "", -1, -1)
+                            frm출력.fpS.Cells(i, frm출력.pos("단가", True)).Text = TRA(0, "", "", -1, -1)
                         End If
                     End If
                 Next

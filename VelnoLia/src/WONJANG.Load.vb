@@ -346,7 +346,7 @@ NEXTPROG:
     ''' <summary>
     ''' Timer1 runs only while a job is active. Elapsed seconds are now minus arwr; for example,
     ''' a start of 3600 and a current value of 3725 give IX = 125, which ToTIME formats. When
-    ''' is출력완료 is set, the controls are reset and ascl is shown. If the config number is 0, it
+    ''' is출력완료 is set, the controls are reset and frm출력 is shown. If the config number is 0, it
     ''' opens as an MDI child of n메인폼.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal a As Object, ByVal b As EventArgs) Handles Timer1.Tick
@@ -357,9 +357,9 @@ NEXTPROG:
         End If
         If is출력완료 Then
             F작업중설정(False)
-            If cfg숫자(foFOXA73, foFOXA74, "") = 0 Then ascl.MdiParent = n메인폼
-            ascl.Show()
-            ascl.WindowState = FormWindowState.Normal
+            If cfg숫자(foFOXA73, foFOXA74, "") = 0 Then frm출력.MdiParent = n메인폼
+            frm출력.Show()
+            frm출력.WindowState = FormWindowState.Normal
         End If
 
     End Sub

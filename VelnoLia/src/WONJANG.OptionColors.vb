@@ -53,41 +53,41 @@ Partial Public Class WONJANG
         For i = 0 To ascw.DefaultView.Count - 1
             drv = ascw.DefaultView(i)
             nACC = drv("ACC")
-            arwa = drv("SMTB")
-            arwb = drv("BMTB")
-            arwd = drv("ROG")
+            i거래처A = drv("SMTB")
+            i거래처B = drv("BMTB")
+            i사원 = drv("ROG")
             n소속 = ascy.DefaultView.Find(nACC)
             lb출력 = True
             ' When a fixed employee is configured and util.cfg숫자 returns 0, rows whose ROG differs
             ' from that employee are dropped.
             If lb출력 AndAlso config.x사원고정 > 0 AndAlso util.cfg숫자("", "", "") = 0 _
-            AndAlso arwd <> config.x사원고정 Then lb출력 = False
+            AndAlso i사원 <> config.x사원고정 Then lb출력 = False
             ' Rows with neither SMTB nor BMTB are dropped unless asco is set; later, nACC of 0
             ' needs ascq and ROG of 0 needs ascp.
-            If lb출력 AndAlso arwa = 0 And arwb = 0 AndAlso Not asco Then lb출력 = False
+            If lb출력 AndAlso i거래처A = 0 And i거래처B = 0 AndAlso Not asco Then lb출력 = False
             If lb출력 AndAlso nACC = 0 AndAlso Not ascq Then lb출력 = False
-            If lb출력 AndAlso arwd = 0 AndAlso Not ascp Then lb출력 = False
+            If lb출력 AndAlso i사원 = 0 AndAlso Not ascp Then lb출력 = False
             ' All lookup results start at -1, meaning not found, before the optional Find calls
             ' below.
             n수신 = -1 : n소속 = -1 : n발신 = -1 : n예산 = -1 : n로트 = -1
-            If lb출력 AndAlso (arwa > 0 Or arwb > 0) Then
-                ' An arvz of 99 skips every lookup; 98 looks up only SMTB; any other value looks
+            If lb출력 AndAlso (i거래처A > 0 Or i거래처B > 0) Then
+                ' An i계정 of 99 skips every lookup; 98 looks up only SMTB; any other value looks
                 ' up three keys.
-                If arvz <> 99 Then
-                    If arvz = 98 Then
-                        n수신 = ascx.DefaultView.Find(arwa)
+                If i계정 <> 99 Then
+                    If i계정 = 98 Then
+                        n수신 = ascx.DefaultView.Find(i거래처A)
                     Else
-                        n수신 = ascx.DefaultView.Find(arwa)
-                        n발신 = ascx.DefaultView.Find(arwb)
+                        n수신 = ascx.DefaultView.Find(i거래처A)
+                        n발신 = ascx.DefaultView.Find(i거래처B)
                         n예산 = ascx.DefaultView.Find(arwc)
                     End If
                 End If
-                ' With asco off, the row survives only if at least one lookup hit, so with arvz of
+                ' With asco off, the row survives only if at least one lookup hit, so with i계정 of
                 ' 99 every such row is dropped.
                 If Not asco AndAlso n수신 = -1 AndAlso n발신 = -1 AndAlso n예산 = -1 Then lb출력 = False
             End If
-            If lb출력 AndAlso arwd > 0 Then
-                n로트 = ascz.DefaultView.Find(arwd)
+            If lb출력 AndAlso i사원 > 0 Then
+                n로트 = ascz.DefaultView.Find(i사원)
                 ' A ROG missing from ascz drops the row unless ascp is set.
                 If Not ascp AndAlso n로트 = -1 Then lb출력 = False
             End If
@@ -140,24 +140,24 @@ Partial Public Class WONJANG
             Exit Sub
         End If
         목록.Sort()
-        ascl.Text = "거래처코드도우미리스트"
-        ascl.c환경폭디폴트 = "거래처코드명,,,,500,계정,,,,150,소속,,,,200,개인번호,,,,200,구분,,,,50,사업자번호,,,,250,업태.종목,,,,400,우편번호,,,,80,주소,,,,500,은행,,,,120,계좌번호,,,,200,예금주,,,,150,"
+        frm출력.Text = "거래처코드도우미리스트"
+        frm출력.c환경폭디폴트 = "거래처코드명,,,,500,계정,,,,150,소속,,,,200,개인번호,,,,200,구분,,,,50,사업자번호,,,,250,업태.종목,,,,400,우편번호,,,,80,주소,,,,500,은행,,,,120,계좌번호,,,,200,예금주,,,,150,"
 
         ' Two field definitions of five slots each; slot 3 of each row stays unset.
-        ascl.spFIELD = New String(1, 4) {}
-        ascl.spFIELD(0, 0) = "거래처코드명" : ascl.spFIELD(0, 1) = "" : ascl.spFIELD(0, 2) = "" : ascl.spFIELD(0, 4) = ""
-        ascl.spFIELD(1, 0) = "소속" : ascl.spFIELD(1, 1) = "" : ascl.spFIELD(1, 2) = "" : ascl.spFIELD(1, 4) = ""
-        ascl.spEXTEND = New String(2, 1) {}
-        ascl.spEXTEND(0, 0) = "sel" : ascl.spEXTEND(0, 1) = ""
-        ascl.spEXTEND(1, 0) = "star" : ascl.spEXTEND(1, 1) = ""
-        ascl.spEXTEND(2, 0) = "end" : ascl.spEXTEND(2, 1) = ""
-        ascl.fp정의(False, True)
-        ascl.Title = ascl.Text
-        ascl.c환경폰트디폴트 = "9,10,10,9,9,10,7,10,7,10,10,10,10,"
-        ascl.SubTitle = New String(1) {}
-        ascl.SubTitle(0) = (util.YEAR4(asak) & " ~ " & util.YEAR4(asal))
-        ascl.SubTitle(1) = ascu
-        ascl.fpS.RowCount = 0
+        frm출력.spFIELD = New String(1, 4) {}
+        frm출력.spFIELD(0, 0) = "거래처코드명" : frm출력.spFIELD(0, 1) = "" : frm출력.spFIELD(0, 2) = "" : frm출력.spFIELD(0, 4) = ""
+        frm출력.spFIELD(1, 0) = "소속" : frm출력.spFIELD(1, 1) = "" : frm출력.spFIELD(1, 2) = "" : frm출력.spFIELD(1, 4) = ""
+        frm출력.spEXTEND = New String(2, 1) {}
+        frm출력.spEXTEND(0, 0) = "sel" : frm출력.spEXTEND(0, 1) = ""
+        frm출력.spEXTEND(1, 0) = "star" : frm출력.spEXTEND(1, 1) = ""
+        frm출력.spEXTEND(2, 0) = "end" : frm출력.spEXTEND(2, 1) = ""
+        frm출력.fp정의(False, True)
+        frm출력.Title = frm출력.Text
+        frm출력.c환경폰트디폴트 = "9,10,10,9,9,10,7,10,7,10,10,10,10,"
+        frm출력.SubTitle = New String(1) {}
+        frm출력.SubTitle(0) = (util.YEAR4(asak) & " ~ " & util.YEAR4(asal))
+        frm출력.SubTitle(1) = ascu
+        frm출력.fpS.RowCount = 0
 
         Dim s계정 As String = ""
         Dim s소속 As String = ""
@@ -175,42 +175,42 @@ Partial Public Class WONJANG
             ' is added.
             If s계정 <> split(0) Then
                 If ks <> 0 Then
-                    ascl.fpS.Cells(asca, 1).Text = ascl.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
+                    frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
                     ks = 0
                 End If
-                ascl.fpS.RowCount += 1
-                asca = ascl.fpS.RowCount - 1
-                ascl.fpS.Cells(asca, 0).Font = CType(ff, System.Drawing.Font)
-                ascl.fpS.Cells(asca, 0).Text = split(0)
+                frm출력.fpS.RowCount += 1
+                asca = frm출력.fpS.RowCount - 1
+                frm출력.fpS.Cells(asca, 0).Font = CType(ff, System.Drawing.Font)
+                frm출력.fpS.Cells(asca, 0).Text = split(0)
                 s계정 = split(0)
             End If
             ' The same flush-and-heading step repeats for each change of affiliation, so a
             ' subtotal covers one affiliation within one account.
             If s소속 <> split(2) Then
                 If ks <> 0 Then
-                    ascl.fpS.Cells(asca, 1).Text = ascl.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
+                    frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
                     ks = 0
                 End If
-                ascl.fpS.RowCount += 1
-                asca = ascl.fpS.RowCount - 1
-                ascl.fpS.Cells(asca, 0).Text = split(2)
+                frm출력.fpS.RowCount += 1
+                asca = frm출력.fpS.RowCount - 1
+                frm출력.fpS.Cells(asca, 0).Text = split(2)
                 s소속 = split(2)
             End If
-            s거래처 = ascl.fpS.Cells(asca, 1).Text & " " & split(3)
+            s거래처 = frm출력.fpS.Cells(asca, 1).Text & " " & split(3)
             ' Wrap check: if the row holds 65 characters and split(3) is 10, then 65 + 1 + 10 = 76
             ' > 70, so a new row is started and the text begins there with a leading space.
             If s거래처.Length > 행길이 Then
-                ascl.fpS.RowCount += 1
-                asca = ascl.fpS.RowCount - 1
+                frm출력.fpS.RowCount += 1
+                asca = frm출력.fpS.RowCount - 1
             End If
-            ascl.fpS.Cells(asca, 1).Text = ascl.fpS.Cells(asca, 1).Text & " " & split(3)
+            frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " " & split(3)
             ' The numeric value of split(3), via util.drVAL, adds to the group subtotal shown in
             ' brackets when the group closes.
             ks = ks + util.drVAL(split(3), True)
         Next
         ' Flushes the last group's subtotal, which no heading change closed.
         If ks <> 0 Then
-            ascl.fpS.Cells(asca, 1).Text = ascl.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
+            frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
         End If
         ' Marks the list as built.
         is출력완료 = True

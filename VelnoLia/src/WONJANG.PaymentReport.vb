@@ -12,14 +12,14 @@ Partial Public Class WONJANG
 	Inherits System.Windows.Forms.Form
 	
 	''' <summary>
-	''' Builds a payment statement grid in ascl from the rows of ascw's filtered view. Each row that
+	''' Builds a payment statement grid in frm출력 from the rows of ascw's filtered view. Each row that
 	''' passes the filters becomes one joined string whose first eight characters are the date key,
 	''' and the sorted list of those strings drives everything after it. The distinct group keys
 	''' become amount columns, placed between three leading columns and eight trailing ones, and the
 	''' distinct date keys become day blocks. Each day gets two header rows, one row per entry key
 	''' with a row total, a blank row and a row of subtotals for each column; repeated cells down
 	''' one column are then merged. The views ascx, ascy and ascz and the flags asco, ascp and ascq
-	''' must be set before the call, and form fields such as arvo and arwe are overwritten along the
+	''' must be set before the call, and form fields such as s전표 and d행수량 are overwritten along the
 	''' way.
 	''' </summary>
 	Private Sub asgj()
@@ -112,18 +112,18 @@ Partial Public Class WONJANG
 				' CInt and CDec throw on DBNull, so these columns must always hold values; the
 				' results go into form fields that later code reads.
 				arwk = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624342)))
-				arvo = CStr(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624360)))
-				arvx = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624380)))
-				arvz = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624390)))
+				s전표 = CStr(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624360)))
+				i순번 = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624380)))
+				i계정 = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624390)))
 				asgjpart = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624408)))
-				arwe = CDec(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624426)))
-				arwg = CDec(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624434)))
+				d행수량 = CDec(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624426)))
+				d행단가 = CDec(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624434)))
 				arwh = CDec(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624448)))
 				arwi = CDec(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624458)))
 				
-				arwa = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624474)))
-				arwb = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624486)))
-				arwd = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624502)))
+				i거래처A = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624474)))
+				i거래처B = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624486)))
+				i사원 = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624502)))
 				
 				ascb25 = ascy.DefaultView.Find(asgjpart)
 				
@@ -131,10 +131,10 @@ Partial Public Class WONJANG
 				
 				If adfk = True Then
 					' When an employee is fixed in config and the setting read through util.cfg숫자
-					' is zero, rows for any other arwd are dropped.
+					' is zero, rows for any other i사원 are dropped.
 					If config.x사원고정 > 0 Then
 						If util.cfg숫자(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624510), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624530), "") = 0 Then
-							If arwd <> config.x사원고정 Then
+							If i사원 <> config.x사원고정 Then
 								adfk = False
 							End If
 						End If
@@ -143,9 +143,9 @@ Partial Public Class WONJANG
 				
 				
 				If adfk = True Then
-					' Rows with both arwa and arwb zero are kept only when asco is True; in the
-					' same way, rows with part 0 need ascq and rows with arwd 0 need ascp.
-					If arwa = 0 And arwb = 0 Then
+					' Rows with both i거래처A and i거래처B zero are kept only when asco is True; in the
+					' same way, rows with part 0 need ascq and rows with i사원 0 need ascp.
+					If i거래처A = 0 And i거래처B = 0 Then
 						If asco = False Then
 							adfk = False
 						End If
@@ -161,7 +161,7 @@ Partial Public Class WONJANG
 				End If
 				
 				If adfk = True Then
-					If arwd = 0 Then
+					If i사원 = 0 Then
 						If ascp = False Then
 							adfk = False
 						End If
@@ -178,17 +178,17 @@ Partial Public Class WONJANG
 				asgjp4 = -1
 				
 				If adfk = True Then
-					If arwa > 0 Or arwb > 0 Then
+					If i거래처A > 0 Or i거래처B > 0 Then
 						
-						' When arvz is 99 no lookup is done, so with asco False such a row is
+						' When i계정 is 99 no lookup is done, so with asco False such a row is
 						' dropped by the next check; arwc is not assigned in this method and keeps
 						' its earlier value.
-						If arvz <> 99 Then
-							If arvz = 98 Then
-								asgjmok1idx = ascx.DefaultView.Find(arwa)
+						If i계정 <> 99 Then
+							If i계정 = 98 Then
+								asgjmok1idx = ascx.DefaultView.Find(i거래처A)
 							Else
-								asgjmok1idx = ascx.DefaultView.Find(arwa)
-								asgjmok2idx = ascx.DefaultView.Find(arwb)
+								asgjmok1idx = ascx.DefaultView.Find(i거래처A)
+								asgjmok2idx = ascx.DefaultView.Find(i거래처B)
 								asgjP2 = ascx.DefaultView.Find(arwc)
 							End If
 						End If
@@ -208,9 +208,9 @@ Partial Public Class WONJANG
 				End If
 				
 				If adfk = True Then
-					If arwd > 0 Then
-						' A positive arwd must exist in ascz's view unless ascp is True.
-						asgjp4 = ascz.DefaultView.Find(arwd)
+					If i사원 > 0 Then
+						' A positive i사원 must exist in ascz's view unless ascp is True.
+						asgjp4 = ascz.DefaultView.Find(i사원)
 						If ascp = False Then
 							If asgjp4 = -1 Then
 								adfk = False
@@ -275,11 +275,11 @@ Partial Public Class WONJANG
 					
 					asgjkisung = CStr(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625072)))
 					
-					' The string starts with arvo, so sorting orders entries by date key first.
+					' The string starts with s전표, so sorting orders entries by date key first.
 					' Later code splits it with util.drSPLIT and reads fields by position, with
 					' the amount at 7 and the part at 15, so the order of pieces here fixes those
 					' indexes.
-					asgjcon1 = arvo & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625092) & asgjkwamok & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625098) & arvo_pboho & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625104) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625110)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625122) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625128)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625138) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625144)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625164) & asgjkwamok & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625172) & asgjcon & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625180) & arvo_pboho & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625188) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625196)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625208) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625216)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625226) & asgjkisung & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625234) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625242)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625250) & asgjgumok2 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625258) & asgjp3 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625266) & asgjp2val & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625274) & asgjgumok1 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625282) & asgjbal & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625290) & asgjgumok3 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625298) & asgjtmp & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625306) & asgjpart
+					asgjcon1 = s전표 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625092) & asgjkwamok & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625098) & arvo_pboho & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625104) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625110)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625122) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625128)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625138) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625144)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625164) & asgjkwamok & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625172) & asgjcon & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625180) & arvo_pboho & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625188) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625196)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625208) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625216)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625226) & asgjkisung & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625234) & .Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625242)) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625250) & asgjgumok2 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625258) & asgjp3 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625266) & asgjp2val & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625274) & asgjgumok1 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625282) & asgjbal & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625290) & asgjgumok3 & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625298) & asgjtmp & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625306) & asgjpart
 					
 					
 					asgjary1.Add(asgjcon1)
@@ -299,9 +299,9 @@ Partial Public Class WONJANG
 		' grouped by date key and then by the fields that follow it.
 		asgjary1.Sort()
 		
-		ascl.Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625314)
-		ascl.MeText양식여백 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625326)
-		ascl.c환경폭디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625340)
+		frm출력.Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625314)
+		frm출력.MeText양식여백 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625326)
+		frm출력.c환경폭디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625340)
 		
 		Dim asgjdt As DateTime
 		
@@ -313,8 +313,8 @@ Partial Public Class WONJANG
 		
 		'날짜와 부서를 묶는다.
 		For i = 0 To asgjary1.Count - 1
-			' The first eight characters are the date key; arvo is reused to hold it.
-			arvo = util.drLEFT(asgjary1.Item(i), 8)
+			' The first eight characters are the date key; s전표 is reused to hold it.
+			s전표 = util.drLEFT(asgjary1.Item(i), 8)
 			aby = util.drSPLIT(asgjary1.Item(i), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625428), 20, 1000)
 			asgjpart = CInt(util.drVAL(aby(15), True))
 			' Each distinct combination of fields 6, 4, 5 and 15 becomes one amount column, and
@@ -325,8 +325,8 @@ Partial Public Class WONJANG
 				asgjary2.Add(q)
 			End If
 			
-			If asgjary3.IndexOf(arvo) = -1 Then
-				asgjary3.Add(arvo)
+			If asgjary3.IndexOf(s전표) = -1 Then
+				asgjary3.Add(s전표)
 			End If
 		Next
 		
@@ -344,24 +344,24 @@ Partial Public Class WONJANG
 		Next
 		
 		'프린트 columncount 계산 및 배열선언
-		ascl.fpS.ColumnCount = 3 + asgjary2.Count + 8
-		asgjcolsu = ascl.fpS.ColumnCount
+		frm출력.fpS.ColumnCount = 3 + asgjary2.Count + 8
+		asgjcolsu = frm출력.fpS.ColumnCount
 		' spFIELD holds one definition row per print column, with the header text at index 0.
-		ReDim ascl.spFIELD(asgjcolsu - 1, 4)
+		ReDim frm출력.spFIELD(asgjcolsu - 1, 4)
 		
 		'머리설정
-		ascl.spFIELD(0, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625468)
-		ascl.spFIELD(0, 1) = ""
-		ascl.spFIELD(0, 2) = ""
-		ascl.spFIELD(0, 4) = ""
-		ascl.spFIELD(1, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625476)
-		ascl.spFIELD(1, 1) = ""
-		ascl.spFIELD(1, 2) = ""
-		ascl.spFIELD(1, 4) = ""
-		ascl.spFIELD(2, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625490)
-		ascl.spFIELD(2, 1) = ""
-		ascl.spFIELD(2, 2) = ""
-		ascl.spFIELD(2, 4) = ""
+		frm출력.spFIELD(0, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625468)
+		frm출력.spFIELD(0, 1) = ""
+		frm출력.spFIELD(0, 2) = ""
+		frm출력.spFIELD(0, 4) = ""
+		frm출력.spFIELD(1, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625476)
+		frm출력.spFIELD(1, 1) = ""
+		frm출력.spFIELD(1, 2) = ""
+		frm출력.spFIELD(1, 4) = ""
+		frm출력.spFIELD(2, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625490)
+		frm출력.spFIELD(2, 1) = ""
+		frm출력.spFIELD(2, 2) = ""
+		frm출력.spFIELD(2, 4) = ""
 		
 		' asgjrow moves in step with the columns: starting at 2, the group loop fills 3 to 6 in
 		' the example and the eight blocks below fill 7 to 14, the last column.
@@ -373,73 +373,73 @@ Partial Public Class WONJANG
 			asgjsp = util.drSPLIT(asgjary2.Item(i), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625500), 10, 1000)
 			' The group header joins fields 6 and 4 with a separator, so it can later be split
 			' across two header rows.
-			ascl.spFIELD(asgjrow, 0) = asgjsp(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625508) & asgjsp(1)
-			ascl.spFIELD(asgjrow, 1) = ""
-			ascl.spFIELD(asgjrow, 2) = ""
-			ascl.spFIELD(asgjrow, 4) = ""
+			frm출력.spFIELD(asgjrow, 0) = asgjsp(0) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625508) & asgjsp(1)
+			frm출력.spFIELD(asgjrow, 1) = ""
+			frm출력.spFIELD(asgjrow, 2) = ""
+			frm출력.spFIELD(asgjrow, 4) = ""
 		Next
 		
 		asgjrow = asgjrow + 1
 		asgjcol3 = asgjrow
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625514)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625514)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		asgjrow = asgjrow + 1
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625522)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625522)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		asgjrow = asgjrow + 1
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625532)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625532)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		asgjrow = asgjrow + 1
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625542)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625542)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		asgjrow = asgjrow + 1
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625554)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625554)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		asgjrow = asgjrow + 1
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625562)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625562)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		asgjrow = asgjrow + 1
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625576)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625576)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		asgjrow = asgjrow + 1
-		ascl.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625586)
-		ascl.spFIELD(asgjrow, 1) = ""
-		ascl.spFIELD(asgjrow, 2) = ""
-		ascl.spFIELD(asgjrow, 4) = ""
+		frm출력.spFIELD(asgjrow, 0) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625586)
+		frm출력.spFIELD(asgjrow, 1) = ""
+		frm출력.spFIELD(asgjrow, 2) = ""
+		frm출력.spFIELD(asgjrow, 4) = ""
 		
 		
 		
-		ascl.spEXTEND = {{enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625596), ""}, {enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625604), ""}, {enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625612), ""}}
-		ascl.fp정의(True, True)
-		ascl.Title = ascl.Text
-		ascl.c환경폰트디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625620)
+		frm출력.spEXTEND = {{enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625596), ""}, {enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625604), ""}, {enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625612), ""}}
+		frm출력.fp정의(True, True)
+		frm출력.Title = frm출력.Text
+		frm출력.c환경폰트디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625620)
 		
-		ascl.SubTitle = {util.YEAR4(asak) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625726) & util.YEAR4(asal), ascu}
+		frm출력.SubTitle = {util.YEAR4(asak) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625726) & util.YEAR4(asal), ascu}
 		' The grid is emptied here, and every row below is appended by raising RowCount.
-		ascl.fpS.RowCount = 0
-		ascl.is헤더 = False
-		ascl.is엑셀헤더표시 = False
+		frm출력.fpS.RowCount = 0
+		frm출력.is헤더 = False
+		frm출력.is엑셀헤더표시 = False
 		
 		Dim asgjty As String
 		Dim asgjgm4 As String
@@ -466,36 +466,36 @@ Partial Public Class WONJANG
 		
 		' Builds one block per distinct date key, in ascending order.
 		For p = 0 To asgjary3.Count - 1
-			ascl.fpS.RowCount += 1
-			asca = ascl.fpS.RowCount - 1
+			frm출력.fpS.RowCount += 1
+			asca = frm출력.fpS.RowCount - 1
 			For i = 0 To asgjcolsu - 1
 				' The first header row shows the part of each column header before the separator.
-				asgjsp = util.drSPLIT(ascl.spFIELD(i, 0), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625740), 2, 1000)
-				ascl.fpS.Cells(asca, i).Text = asgjsp(0)
+				asgjsp = util.drSPLIT(frm출력.spFIELD(i, 0), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625740), 2, 1000)
+				frm출력.fpS.Cells(asca, i).Text = asgjsp(0)
 			Next
 			' The day cell shows the date key from its fourth character on, plus the weekday from
 			' util.YOIL; CDate requires the key to parse as a date.
-			ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625746), True)).Text = util.SUBS(asgjary3.Item(p), 4, 10000000) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625756) & util.YOIL(util.DTOC(CDate(asgjary3.Item(p)), False, 0), False) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625762)
+			frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625746), True)).Text = util.SUBS(asgjary3.Item(p), 4, 10000000) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625756) & util.YOIL(util.DTOC(CDate(asgjary3.Item(p)), False, 0), False) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625762)
 			
-			ascl.fpS.RowCount += 1
-			asca = ascl.fpS.RowCount - 1
+			frm출력.fpS.RowCount += 1
+			asca = frm출력.fpS.RowCount - 1
 			For i = 0 To asgjcolsu - 1
-				asgjsp = util.drSPLIT(ascl.spFIELD(i, 0), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625768), 0, 1000)
+				asgjsp = util.drSPLIT(frm출력.spFIELD(i, 0), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625768), 0, 1000)
 				
 				' A two-part header shows its second part on the second row; a one-part header
 				' instead spans both rows, except in column 2.
 				If asgjsp.Length = 2 Then
-					ascl.fpS.Cells(asca, i).Text = asgjsp(1)
+					frm출력.fpS.Cells(asca, i).Text = asgjsp(1)
 				Else
 					If i <> 2 Then
-						ascl.fpS.Cells(asca - 1, i).RowSpan = 2
+						frm출력.fpS.Cells(asca - 1, i).RowSpan = 2
 					End If
 				End If
 			Next
-			ascl.fpS.Cells(asca, 0).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625774)
-			ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625782), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625792)
+			frm출력.fpS.Cells(asca, 0).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625774)
+			frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625782), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625792)
 			' Draws lines only at the top and bottom of the two header rows, across all columns.
-			ascl.fpS.Cells(asca - 1, 0, asca, asgjcolsu - 1).Border = New LineBorder(System.Drawing.Color.Black, 1, False, True, False, True)
+			frm출력.fpS.Cells(asca - 1, 0, asca, asgjcolsu - 1).Border = New LineBorder(System.Drawing.Color.Black, 1, False, True, False, True)
 			
 			asgjp4old = ""
 			util.AFILL(asgjjanmon, 0)
@@ -506,12 +506,12 @@ Partial Public Class WONJANG
 			' Every entry is scanned, and only those with this day's date key are used.
 			For i = 0 To asgjary1.Count - 1
 				
-				arvo = util.drLEFT(asgjary1.Item(i), 8)
+				s전표 = util.drLEFT(asgjary1.Item(i), 8)
 				
-				If asgjary3.Item(p) = arvo Then
+				If asgjary3.Item(p) = s전표 Then
 					aby = util.drSPLIT(asgjary1.Item(i), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625802), 20, 1000)
 					
-					arwe = CDec(util.drVAL(aby(7), True))
+					d행수량 = CDec(util.drVAL(aby(7), True))
 					
 					' The same combination of fields 6, 4, 5 and 15 is looked up in asgjary2, so the
 					' amount goes to the column built for this entry's combination.
@@ -523,46 +523,46 @@ Partial Public Class WONJANG
 					' 150, then a new row with 30.
 					If asgjp4old <> aby(1) & aby(3) Then
 						asgjp4old = aby(1) & aby(3)
-						ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625810), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625818), -1, -1)
+						frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625810), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625818), -1, -1)
 						asgjjanmon1 = 0
-						ascl.fpS.RowCount += 1
-						asca = ascl.fpS.RowCount - 1
-					ElseIf ascl.fpS.Cells(asca, 3 + ascb).Text <> "" Then
-						ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625824), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625832), -1, -1)
+						frm출력.fpS.RowCount += 1
+						asca = frm출력.fpS.RowCount - 1
+					ElseIf frm출력.fpS.Cells(asca, 3 + ascb).Text <> "" Then
+						frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625824), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625832), -1, -1)
 						asgjjanmon1 = 0
-						ascl.fpS.RowCount += 1
-						asca = ascl.fpS.RowCount - 1
+						frm출력.fpS.RowCount += 1
+						asca = frm출력.fpS.RowCount - 1
 					End If
-					ascl.fpS.Cells(asca, 3 + ascb).Text = util.TRA(arwe, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625838), -1, -1)
+					frm출력.fpS.Cells(asca, 3 + ascb).Text = util.TRA(d행수량, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625838), -1, -1)
 					' Adds the amount both to its column's day subtotal and to the current row's
 					' total.
-					asgjjanmon(ascb) += arwe
-					asgjjanmon1 = asgjjanmon1 + arwe
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625844), True)).Text = aby(1)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625852), True)).Text = aby(2)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625866), True)).Text = aby(3)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625876), True)).Text = aby(8)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625886), True)).Text = aby(9)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625896), True)).Text = aby(10)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625908), True)).Text = aby(11)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625916), True)).Text = aby(12)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625930), True)).Text = aby(13)
-					ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625940), True)).Text = aby(14)
+					asgjjanmon(ascb) += d행수량
+					asgjjanmon1 = asgjjanmon1 + d행수량
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625844), True)).Text = aby(1)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625852), True)).Text = aby(2)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625866), True)).Text = aby(3)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625876), True)).Text = aby(8)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625886), True)).Text = aby(9)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625896), True)).Text = aby(10)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625908), True)).Text = aby(11)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625916), True)).Text = aby(12)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625930), True)).Text = aby(13)
+					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625940), True)).Text = aby(14)
 				End If
 				' This is rewritten on every pass, so the last data row of the day ends with its
 				' own running total; in the example above it shows 30.
-				ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625950), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625958), -1, -1)
+				frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625950), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625958), -1, -1)
 				
 			Next
 			
 			' Leaves one blank row and puts the subtotal row after it; in the example, group 0
 			' shows 130 and group 1 shows 50.
-			ascl.fpS.RowCount += 2
-			asca = ascl.fpS.RowCount - 1
+			frm출력.fpS.RowCount += 2
+			asca = frm출력.fpS.RowCount - 1
 			
-			ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625964), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625974)
+			frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625964), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625974)
 			For j = 0 To asgjpartary.Count - 1
-				ascl.fpS.Cells(asca, 3 + j).Text = util.TRA(asgjjanmon(j), config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625982), -1, -1)
+				frm출력.fpS.Cells(asca, 3 + j).Text = util.TRA(asgjjanmon(j), config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625982), -1, -1)
 			Next
 		Next
 		
@@ -571,16 +571,16 @@ Partial Public Class WONJANG
 		' asgji its length, and the span is set when the text changes. For texts a, a, a, b, row 0
 		' spans 3 rows and row 3 starts a new run.
 		asgjty = ""
-		For asca = 0 To ascl.fpS.RowCount - 1
-			If asgjty = ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625988), True)).Text Then
+		For asca = 0 To frm출력.fpS.RowCount - 1
+			If asgjty = frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625988), True)).Text Then
 			Else
-				asgjty = ascl.fpS.Cells(asca, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625996), True)).Text
+				asgjty = frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625996), True)).Text
 				If asca > 0 Then
-					ascl.fpS.Cells(asgjrowst, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626004), True)).RowSpan = asgji
+					frm출력.fpS.Cells(asgjrowst, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626004), True)).RowSpan = asgji
 					' Spans of more than one row are top-aligned unless the cell holds one
 					' specific text.
-					If ascl.fpS.Cells(asgjrowst, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626012), True)).Text <> enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626020) And asgji > 1 Then
-						ascl.fpS.Cells(asgjrowst, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626028), True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top
+					If frm출력.fpS.Cells(asgjrowst, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626012), True)).Text <> enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626020) And asgji > 1 Then
+						frm출력.fpS.Cells(asgjrowst, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626028), True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top
 					End If
 				End If
 				asgjrowst = asca
@@ -590,9 +590,9 @@ Partial Public Class WONJANG
 		Next
 		' The last run has no change after it, so its span is set after the loop.
 		If asgji > 0 Then
-			ascl.fpS.Cells(asgjrowst, ascl.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626036), True)).RowSpan = asgji
+			frm출력.fpS.Cells(asgjrowst, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626036), True)).RowSpan = asgji
 		End If
-		ascl.fpS.Cells(0, 0, ascl.fpS.RowCount - 1, ascl.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+		frm출력.fpS.Cells(0, 0, frm출력.fpS.RowCount - 1, frm출력.fpS.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 		
 		' Set only when the method reaches its end; the early exits leave it unchanged.
 		asgjfont.Dispose()

@@ -119,33 +119,33 @@ Partial Public Class WONJANG
             ' These form-level fields are overwritten for every row, including rows that are later
             ' rejected, so after the loop they hold the last row's values.
             arwk = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622324))
-            arvo = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622342))
-            arvx = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622362))
-            arvz = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622372))
+            s전표 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622342))
+            i순번 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622362))
+            i계정 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622372))
             i진료 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622390))
-            arwe = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622408))
-            arwg = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622416))
+            d행수량 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622408))
+            d행단가 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622416))
             arwh = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622430))
             arwi = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622440))
-            arwa = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622456))
-            arwb = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622468))
-            arwd = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622484))
+            i거래처A = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622456))
+            i거래처B = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622468))
+            i사원 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622484))
 
             i진료내 = ascy.DefaultView.Find(i진료)
 
             ' bOK starts True and each check below can only clear it. The AndAlso guards skip the
             ' remaining lookups once a row is rejected.
             bOK = True
-            ' When config.x사원고정 is positive and the setting reads 0, only rows whose arwd equals
+            ' When config.x사원고정 is positive and the setting reads 0, only rows whose i사원 equals
             ' config.x사원고정 survive.
             If bOK AndAlso config.x사원고정 > 0 Then
                 If util.cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622492), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622512), "") = 0 Then
-                    If arwd <> config.x사원고정 Then bOK = False
+                    If i사원 <> config.x사원고정 Then bOK = False
                 End If
             End If
 
-            ' A row with both arwa and arwb zero is kept only while asco is True.
-            If bOK AndAlso (arwa = 0 And arwb = 0) Then
+            ' A row with both i거래처A and i거래처B zero is kept only while asco is True.
+            If bOK AndAlso (i거래처A = 0 And i거래처B = 0) Then
                 If asco = False Then bOK = False
             End If
 
@@ -157,8 +157,8 @@ Partial Public Class WONJANG
 
 
             '사용증 체크
-            If bOK AndAlso arwd = 0 Then
-                ' A row with arwd zero is kept only while ascp is True.
+            If bOK AndAlso i사원 = 0 Then
+                ' A row with i사원 zero is kept only while ascp is True.
                 If ascp = False Then bOK = False
             End If
 
@@ -172,26 +172,26 @@ Partial Public Class WONJANG
             i대행증외 = -1
             i사용증외 = -1
 
-            ' When arvz is 99, no lookup runs and all indexes stay -1. When it is 98, only arwa is
-            ' looked up. Otherwise arwa, arwb and the current arwc are all looked up in ascx.
-            If bOK AndAlso (arwa > 0 Or arwb > 0) Then
-                If arvz <> 99 Then
-                    If arvz = 98 Then
-                        i대행증내 = ascx.DefaultView.Find(arwa)
+            ' When i계정 is 99, no lookup runs and all indexes stay -1. When it is 98, only i거래처A is
+            ' looked up. Otherwise i거래처A, i거래처B and the current arwc are all looked up in ascx.
+            If bOK AndAlso (i거래처A > 0 Or i거래처B > 0) Then
+                If i계정 <> 99 Then
+                    If i계정 = 98 Then
+                        i대행증내 = ascx.DefaultView.Find(i거래처A)
                     Else
-                        i대행증내 = ascx.DefaultView.Find(arwa)
-                        i병증내 = ascx.DefaultView.Find(arwb)
+                        i대행증내 = ascx.DefaultView.Find(i거래처A)
+                        i병증내 = ascx.DefaultView.Find(i거래처B)
                         i대행증외 = ascx.DefaultView.Find(arwc)
                     End If
                 End If
                 ' With asco False, a row whose keys match nothing in ascx is dropped, and this
-                ' always happens when arvz is 99.
+                ' always happens when i계정 is 99.
                 If asco = False AndAlso i대행증내 = -1 AndAlso i병증내 = -1 AndAlso i대행증외 = -1 Then bOK = False
             End If
 
-            ' A positive arwd must be found in ascz unless ascp is True.
-            If bOK AndAlso arwd > 0 Then
-                i사용증내 = ascz.DefaultView.Find(arwd)
+            ' A positive i사원 must be found in ascz unless ascp is True.
+            If bOK AndAlso i사원 > 0 Then
+                i사용증내 = ascz.DefaultView.Find(i사원)
                 If ascp = False AndAlso i사용증내 = -1 Then bOK = False
             End If
 
@@ -237,7 +237,7 @@ Partial Public Class WONJANG
                 k처방 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622832))
 
                 i처방 = i진료
-                h처방 = arwa
+                h처방 = i거래처A
                 ' The flags and the four form fields ased to aseg are cleared for each record, so
                 ' one record's history never appears on another record's line.
                 bPRINT1 = False
@@ -283,7 +283,7 @@ Partial Public Class WONJANG
                             i약코드 = drx.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623296))             '약코드
                             k약파트 = drx.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623308))
                             d수량 = drx.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623320))
-                            ' The first kind needs k약파트 equal to h처방 (arwa) and i약코드 of 1, 3 or
+                            ' The first kind needs k약파트 equal to h처방 (i거래처A) and i약코드 of 1, 3 or
                             ' 14. bPRINT1 is set only after the reader closes, so within one year
                             ' the last matching row wins.
                             If bPRINT1 = False And k약파트 = h처방 And util.ASCAN(New Integer() {1, 3, 14}, i약코드) > -1 Then
@@ -369,9 +369,9 @@ Partial Public Class WONJANG
 
 
         '병원별처방인쇄
-        ascl.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623798)
-        ascl.MeText양식여백 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623810)
-        ascl.c환경폭디폴트 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623824)
+        frm출력.Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623798)
+        frm출력.MeText양식여백 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623810)
+        frm출력.c환경폭디폴트 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3623824)
 
         ' Day columns start from dt1's date.
         sDATE = dt1.Value
@@ -388,7 +388,7 @@ Partial Public Class WONJANG
             sDATE = sDATE.AddDays(1)
         Loop
 
-        With ascl
+        With frm출력
 
             ' The sheet has seven fixed columns (0 to 6), one column per day key, and three
             ' trailing columns. With 356 day keys that gives 7 + 356 + 3 = 366 columns.

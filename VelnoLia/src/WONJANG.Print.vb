@@ -53,7 +53,7 @@ Partial Public Class WONJANG
 	Dim asby As Integer
 
 	Dim ascg As C지점고정
-	Dim ascl As frmPRINT
+	Dim frm출력 As frmPRINT
 
 	Public Sub F인쇄()
 
@@ -81,8 +81,8 @@ Partial Public Class WONJANG
 		F작업중설정(True)
 
 
-		ascl = New frmPRINT
-		config.al독립폼.Add(New Object() {ascl, ""})
+		frm출력 = New frmPRINT
+		config.al독립폼.Add(New Object() {frm출력, ""})
 		If p외부제목 = "" Then
 			arwo = New System.Threading.Thread(AddressOf aset)
 			arwo.Start()

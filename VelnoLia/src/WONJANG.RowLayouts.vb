@@ -13,62 +13,62 @@ Partial Public Class WONJANG
 	''' Layout 1 writes ten columns into the last row of the grid.
 	''' </summary>
 	Private Sub asey()
-		ascl.isCSV포맷강제출력 = True
+		frm출력.isCSV포맷강제출력 = True
 		
-		ascl.Text = util.STRT(util.DTOC4(dt1.Value, False), "", "")
+		frm출력.Text = util.STRT(util.DTOC4(dt1.Value, False), "", "")
 		
 		' Columns 1, 3 and 9 go into a직접수정가능컬럼. This routine never writes column 3 and sets column
 		' 9 to an empty string.
-		ascl.a직접수정가능컬럼 = New Integer() {1, 3, 9}
+		frm출력.a직접수정가능컬럼 = New Integer() {1, 3, 9}
 		' The header is written only when the grid holds exactly one row. With RowCount 3, i = 2
 		' and row 2 is filled from list element 2.
-		Dim i As Integer = ascl.fpS.RowCount - 1
+		Dim i As Integer = frm출력.fpS.RowCount - 1
 		If i = 0 Then
-			ascl.fpS.ColumnHeader.Cells(0, 0).Text = "진료년"
-			ascl.fpS.ColumnHeader.Cells(0, 1).Text = "코드"
-			ascl.fpS.ColumnHeader.Cells(0, 2).Text = "내역"
-			ascl.fpS.ColumnHeader.Cells(0, 3).Text = "요양기관기호"
-			ascl.fpS.ColumnHeader.Cells(0, 4).Text = "금액"
-			ascl.fpS.ColumnHeader.Cells(0, 5).Text = "COMPANY_CODE"
-			ascl.fpS.ColumnHeader.Cells(0, 6).Text = "약속번호"
-			ascl.fpS.ColumnHeader.Cells(0, 7).Text = "진료일자"
-			ascl.fpS.ColumnHeader.Cells(0, 8).Text = "시장구분"
-			ascl.fpS.ColumnHeader.Cells(0, 9).Text = "지사기호"
+			frm출력.fpS.ColumnHeader.Cells(0, 0).Text = "진료년"
+			frm출력.fpS.ColumnHeader.Cells(0, 1).Text = "코드"
+			frm출력.fpS.ColumnHeader.Cells(0, 2).Text = "내역"
+			frm출력.fpS.ColumnHeader.Cells(0, 3).Text = "요양기관기호"
+			frm출력.fpS.ColumnHeader.Cells(0, 4).Text = "금액"
+			frm출력.fpS.ColumnHeader.Cells(0, 5).Text = "COMPANY_CODE"
+			frm출력.fpS.ColumnHeader.Cells(0, 6).Text = "약속번호"
+			frm출력.fpS.ColumnHeader.Cells(0, 7).Text = "진료일자"
+			frm출력.fpS.ColumnHeader.Cells(0, 8).Text = "시장구분"
+			frm출력.fpS.ColumnHeader.Cells(0, 9).Text = "지사기호"
 		End If
 		Dim j As Integer = i
 		
-		ascl.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(arvo), "", ""), True)
-		ascl.fpS.Cells(i, 1).Value = 1
-		ascl.fpS.Cells(i, 2).CellType = util_Farpoint.TxtCell
+		frm출력.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(s전표), "", ""), True)
+		frm출력.fpS.Cells(i, 1).Value = 1
+		frm출력.fpS.Cells(i, 2).CellType = util_Farpoint.TxtCell
 		' When cfg숫자 for cbo보건소코드 returns 1, column 2 takes arvv whole. Otherwise it takes the
-		' first element that util.drSPLIT returns from arvt.
+		' first element that util.drSPLIT returns from s적요.
 		If util.cfg숫자("cbo보건소코드", "0", "") = 1 Then
-			ascl.fpS.Cells(i, 2).Value = arvv
+			frm출력.fpS.Cells(i, 2).Value = arvv
 		Else
-			ascl.fpS.Cells(i, 2).Value = util.drSPLIT(arvt, "", 2, 1000)(0)
+			frm출력.fpS.Cells(i, 2).Value = util.drSPLIT(s적요, "", 2, 1000)(0)
 		End If
-		' If arvz is 19, 22 or 23, the amount comes from arze and column 5 from arzc at the same
+		' If i계정 is 19, 22 or 23, the amount comes from arze and column 5 from arzc at the same
 		' index. Any other value takes the amount from aryr and writes the single asdx into column
 		' 5 for every row.
-		If arvz = 23 Or arvz = 22 Or arvz = 19 Then
-			ascl.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
-			ascl.fpS.Cells(i, 5).Text = CStr(arzc(j))
+		If i계정 = 23 Or i계정 = 22 Or i계정 = 19 Then
+			frm출력.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
+			frm출력.fpS.Cells(i, 5).Text = CStr(arzc(j))
 		Else
-			ascl.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
-			ascl.fpS.Cells(i, 5).Text = asdx
+			frm출력.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
+			frm출력.fpS.Cells(i, 5).Text = asdx
 		End If
 		
 		' Columns 6 and 7 both come from the same arxr entry: the slices util.SUBS takes from
 		' start 1 for 6 and from start 11 for 10, each trimmed.
-		ascl.fpS.Cells(i, 6).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
-		ascl.fpS.Cells(i, 7).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
+		frm출력.fpS.Cells(i, 6).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
+		frm출력.fpS.Cells(i, 7).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
 		
-		ascl.fpS.Cells(i, 8).Value = util.TRA(arwe, config.xxPICEA, "", -1, -1).Trim
-		ascl.fpS.Cells(i, 9).Value = ""
+		frm출력.fpS.Cells(i, 8).Value = util.TRA(d행수량, config.xxPICEA, "", -1, -1).Trim
+		frm출력.fpS.Cells(i, 9).Value = ""
 		
 		' Clears any formula across columns 0 to 9 of this row, so the cells keep the plain values
 		' just written.
-		ascl.fpS.Cells(i, 0, i, 9).Formula = Nothing
+		frm출력.fpS.Cells(i, 0, i, 9).Formula = Nothing
 	End Sub
 	
 	''' <summary>
@@ -76,185 +76,185 @@ Partial Public Class WONJANG
 	''' other unchanged.
 	''' </summary>
 	Private Sub asez()
-		ascl.isCSV포맷강제출력 = True
+		frm출력.isCSV포맷강제출력 = True
 		
-		ascl.Text = util.STRT(util.DTOC4(dt1.Value, False), "", "")
-		ascl.a직접수정가능컬럼 = New Integer() {1, 3, 9}
-		Dim i As Integer = ascl.fpS.RowCount - 1
+		frm출력.Text = util.STRT(util.DTOC4(dt1.Value, False), "", "")
+		frm출력.a직접수정가능컬럼 = New Integer() {1, 3, 9}
+		Dim i As Integer = frm출력.fpS.RowCount - 1
 		If i = 0 Then
-			ascl.fpS.ColumnHeader.Cells(0, 0).Text = "진료년"
-			ascl.fpS.ColumnHeader.Cells(0, 1).Text = "코드"
-			ascl.fpS.ColumnHeader.Cells(0, 2).Text = "내역"
-			ascl.fpS.ColumnHeader.Cells(0, 3).Text = "요양기관기호"
-			ascl.fpS.ColumnHeader.Cells(0, 4).Text = "금액"
-			ascl.fpS.ColumnHeader.Cells(0, 5).Text = "COMPANY_CODE"
-			ascl.fpS.ColumnHeader.Cells(0, 6).Text = "약속번호"
-			ascl.fpS.ColumnHeader.Cells(0, 7).Text = "진료일자"
-			ascl.fpS.ColumnHeader.Cells(0, 8).Text = "시장구분"
-			ascl.fpS.ColumnHeader.Cells(0, 9).Text = "지사기호"
+			frm출력.fpS.ColumnHeader.Cells(0, 0).Text = "진료년"
+			frm출력.fpS.ColumnHeader.Cells(0, 1).Text = "코드"
+			frm출력.fpS.ColumnHeader.Cells(0, 2).Text = "내역"
+			frm출력.fpS.ColumnHeader.Cells(0, 3).Text = "요양기관기호"
+			frm출력.fpS.ColumnHeader.Cells(0, 4).Text = "금액"
+			frm출력.fpS.ColumnHeader.Cells(0, 5).Text = "COMPANY_CODE"
+			frm출력.fpS.ColumnHeader.Cells(0, 6).Text = "약속번호"
+			frm출력.fpS.ColumnHeader.Cells(0, 7).Text = "진료일자"
+			frm출력.fpS.ColumnHeader.Cells(0, 8).Text = "시장구분"
+			frm출력.fpS.ColumnHeader.Cells(0, 9).Text = "지사기호"
 		End If
 		Dim j As Integer = i
 		
-		ascl.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(arvo), "", ""), True)
-		ascl.fpS.Cells(i, 1).Value = 1
-		ascl.fpS.Cells(i, 2).CellType = util_Farpoint.TxtCell
+		frm출력.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(s전표), "", ""), True)
+		frm출력.fpS.Cells(i, 1).Value = 1
+		frm출력.fpS.Cells(i, 2).CellType = util_Farpoint.TxtCell
 		If util.cfg숫자("cbo보건소코드", "0", "") = 1 Then
-			ascl.fpS.Cells(i, 2).Value = arvv
+			frm출력.fpS.Cells(i, 2).Value = arvv
 		Else
-			ascl.fpS.Cells(i, 2).Value = util.drSPLIT(arvt, "", 2, 1000)(0)
+			frm출력.fpS.Cells(i, 2).Value = util.drSPLIT(s적요, "", 2, 1000)(0)
 		End If
-		If arvz = 23 Or arvz = 22 Or arvz = 19 Then
-			ascl.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
-			ascl.fpS.Cells(i, 5).Text = CStr(arzc(j))
+		If i계정 = 23 Or i계정 = 22 Or i계정 = 19 Then
+			frm출력.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
+			frm출력.fpS.Cells(i, 5).Text = CStr(arzc(j))
 		Else
-			ascl.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
-			ascl.fpS.Cells(i, 5).Text = asdx
+			frm출력.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
+			frm출력.fpS.Cells(i, 5).Text = asdx
 		End If
 		
-		ascl.fpS.Cells(i, 6).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
-		ascl.fpS.Cells(i, 7).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
+		frm출력.fpS.Cells(i, 6).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
+		frm출력.fpS.Cells(i, 7).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
 		
-		ascl.fpS.Cells(i, 8).Value = util.TRA(arwe, config.xxPICEA, "", -1, -1).Trim
-		ascl.fpS.Cells(i, 9).Value = ""
+		frm출력.fpS.Cells(i, 8).Value = util.TRA(d행수량, config.xxPICEA, "", -1, -1).Trim
+		frm출력.fpS.Cells(i, 9).Value = ""
 		
-		ascl.fpS.Cells(i, 0, i, 9).Formula = Nothing
+		frm출력.fpS.Cells(i, 0, i, 9).Formula = Nothing
 	End Sub
 	
 	Private Sub asfa()
-		Dim i As Integer = ascl.fpS.RowCount - 1
+		Dim i As Integer = frm출력.fpS.RowCount - 1
 		If i = 0 Then
 			' On the first call the grid gains a row so that row 0 can hold the header labels. The
 			' labels are then copied into the column header and is엑셀헤더표시 is turned off. Trace:
 			' RowCount 1 becomes 2, giving i = 1 and j = 0; a later call with RowCount 3 gives i =
 			' 2 and j = 1.
-			ascl.fpS.RowCount += 1
-			ascl.fpS.Cells(0, 0).Text = "의료기관코드"
-			ascl.fpS.Cells(0, 1).Text = "수진자의료보험번호"
-			ascl.fpS.Cells(0, 2).Text = "수진자주민번호"
-			ascl.fpS.Cells(0, 3).Text = "진료연월일"
-			ascl.fpS.Cells(0, 4).Text = "요양개시연월일"
-			ascl.fpS.Cells(0, 5).Text = "요양종료연월일"
-			ascl.fpS.Cells(0, 6).Text = "총총진료일수"
+			frm출력.fpS.RowCount += 1
+			frm출력.fpS.Cells(0, 0).Text = "의료기관코드"
+			frm출력.fpS.Cells(0, 1).Text = "수진자의료보험번호"
+			frm출력.fpS.Cells(0, 2).Text = "수진자주민번호"
+			frm출력.fpS.Cells(0, 3).Text = "진료연월일"
+			frm출력.fpS.Cells(0, 4).Text = "요양개시연월일"
+			frm출력.fpS.Cells(0, 5).Text = "요양종료연월일"
+			frm출력.fpS.Cells(0, 6).Text = "총총진료일수"
 			For k As Integer = 0 To 6
-				ascl.fpS.ColumnHeader.Cells(0, k).Text = ascl.fpS.Cells(0, k).Text
+				frm출력.fpS.ColumnHeader.Cells(0, k).Text = frm출력.fpS.Cells(0, k).Text
 			Next
-			ascl.is엑셀헤더표시 = False
+			frm출력.is엑셀헤더표시 = False
 		End If
-		i = ascl.fpS.RowCount - 1
+		i = frm출력.fpS.RowCount - 1
 		Dim j As Integer = i - 1
 		
-		ascl.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(arvo), "", ""), True)
-		' Column 1 is 1 when arvz is 99 and 2 for any other value.
-		ascl.fpS.Cells(i, 1).Value = util.IntIF(arvz = 99, 1, 2)
+		frm출력.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(s전표), "", ""), True)
+		' Column 1 is 1 when i계정 is 99 and 2 for any other value.
+		frm출력.fpS.Cells(i, 1).Value = util.IntIF(i계정 = 99, 1, 2)
 		If util.cfg숫자("", "", "") = 1 AndAlso cb이력제.SelectedIndex = 7 Then
-			ascl.fpS.Cells(i, 2).Value = arvv
+			frm출력.fpS.Cells(i, 2).Value = arvv
 		Else
-			Dim parts() As String = Split(arvt, "")
+			Dim parts() As String = Split(s적요, "")
 			For k As Integer = 0 To parts.GetUpperBound(0)
 				' The loop stops at the first part whose trimmed length is at least 8. If no part
 				' qualifies, column 2 is left unset.
 				If parts(k).Trim.Length >= 8 Then
-					ascl.fpS.Cells(i, 2).CellType = util_Farpoint.TxtCell
+					frm출력.fpS.Cells(i, 2).CellType = util_Farpoint.TxtCell
 					If util.cfg숫자("", "", "") = 1 Then
-						ascl.fpS.Cells(i, 2).Value = arvv
+						frm출력.fpS.Cells(i, 2).Value = arvv
 					Else
-						ascl.fpS.Cells(i, 2).Value = parts(k).Trim
+						frm출력.fpS.Cells(i, 2).Value = parts(k).Trim
 					End If
 					Exit For
 				End If
 			Next
 		End If
-		ascl.fpS.Cells(i, 3).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
-		ascl.fpS.Cells(i, 4).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
-		' Columns 5 and 6 take asdh and arwe unchanged, so every row gets the same values.
-		ascl.fpS.Cells(i, 5).Value = asdh
-		ascl.fpS.Cells(i, 6).Value = arwe
+		frm출력.fpS.Cells(i, 3).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
+		frm출력.fpS.Cells(i, 4).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
+		' Columns 5 and 6 take asdh and d행수량 unchanged, so every row gets the same values.
+		frm출력.fpS.Cells(i, 5).Value = asdh
+		frm출력.fpS.Cells(i, 6).Value = d행수량
 	End Sub
 	
 	''' <summary>
 	''' Layout 4 writes fifteen columns and puts its header in row 0 as layout 3 does, so j = i - 1.
 	''' </summary>
 	Private Sub asfb()
-		Dim i As Integer = ascl.fpS.RowCount - 1
+		Dim i As Integer = frm출력.fpS.RowCount - 1
 		If i = 0 Then
-			ascl.fpS.RowCount += 1
-			ascl.fpS.Cells(0, 0).Text = "진료년"
-			ascl.fpS.Cells(0, 1).Text = "진료"
-			ascl.fpS.Cells(0, 2).Text = "코드"
-			ascl.fpS.Cells(0, 3).Text = "금액"
-			ascl.fpS.Cells(0, 4).Text = "요양기관기호"
-			ascl.fpS.Cells(0, 5).Text = "조합코드"
-			ascl.fpS.Cells(0, 6).Text = "약속번호"
-			ascl.fpS.Cells(0, 7).Text = "진료일자"
-			ascl.fpS.Cells(0, 8).Text = "보험구분"
-			ascl.fpS.Cells(0, 9).Text = "내역"
-			ascl.fpS.Cells(0, 10).Text = "보건소코드1"
-			ascl.fpS.Cells(0, 11).Text = "창구수납금액"
-			ascl.fpS.Cells(0, 12).Text = "보건소코드2"
-			ascl.fpS.Cells(0, 13).Text = "수가금액"
-			ascl.fpS.Cells(0, 14).Text = "환자구분"
+			frm출력.fpS.RowCount += 1
+			frm출력.fpS.Cells(0, 0).Text = "진료년"
+			frm출력.fpS.Cells(0, 1).Text = "진료"
+			frm출력.fpS.Cells(0, 2).Text = "코드"
+			frm출력.fpS.Cells(0, 3).Text = "금액"
+			frm출력.fpS.Cells(0, 4).Text = "요양기관기호"
+			frm출력.fpS.Cells(0, 5).Text = "조합코드"
+			frm출력.fpS.Cells(0, 6).Text = "약속번호"
+			frm출력.fpS.Cells(0, 7).Text = "진료일자"
+			frm출력.fpS.Cells(0, 8).Text = "보험구분"
+			frm출력.fpS.Cells(0, 9).Text = "내역"
+			frm출력.fpS.Cells(0, 10).Text = "보건소코드1"
+			frm출력.fpS.Cells(0, 11).Text = "창구수납금액"
+			frm출력.fpS.Cells(0, 12).Text = "보건소코드2"
+			frm출력.fpS.Cells(0, 13).Text = "수가금액"
+			frm출력.fpS.Cells(0, 14).Text = "환자구분"
 			For k As Integer = 0 To 14
-				ascl.fpS.ColumnHeader.Cells(0, k).Text = ascl.fpS.Cells(0, k).Text
+				frm출력.fpS.ColumnHeader.Cells(0, k).Text = frm출력.fpS.Cells(0, k).Text
 			Next
-			ascl.is엑셀헤더표시 = False
+			frm출력.is엑셀헤더표시 = False
 		End If
-		i = ascl.fpS.RowCount - 1
+		i = frm출력.fpS.RowCount - 1
 		Dim j As Integer = i - 1
 		
-		ascl.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(arvo), "", ""), True)
-		ascl.fpS.Cells(i, 1).Value = util.drVAL(asdv, True)
-		' Column 2 is 1 for arvz 2, 4 or 23, and 2 otherwise. Column 3 is 1 when arwe is zero or
-		' more, so arwe -500 gives 2 and arwe 0 gives 1.
-		ascl.fpS.Cells(i, 2).Value = util.IntIF(arvz = 2 Or arvz = 4 Or arvz = 23, 1, 2)
-		ascl.fpS.Cells(i, 3).Value = util.IntIF(arwe >= 0, 1, 2)
-		' For arvz 19, 22 or 23, arze, arzc and arzh fill columns 4 to 6, and aryr and arxx fill
+		frm출력.fpS.Cells(i, 0).Value = util.drVAL(util.STRT(util.YEAR4(s전표), "", ""), True)
+		frm출력.fpS.Cells(i, 1).Value = util.drVAL(asdv, True)
+		' Column 2 is 1 for i계정 2, 4 or 23, and 2 otherwise. Column 3 is 1 when d행수량 is zero or
+		' more, so d행수량 -500 gives 2 and d행수량 0 gives 1.
+		frm출력.fpS.Cells(i, 2).Value = util.IntIF(i계정 = 2 Or i계정 = 4 Or i계정 = 23, 1, 2)
+		frm출력.fpS.Cells(i, 3).Value = util.IntIF(d행수량 >= 0, 1, 2)
+		' For i계정 19, 22 or 23, arze, arzc and arzh fill columns 4 to 6, and aryr and arxx fill
 		' columns 7 and 8. Otherwise the roles swap: aryr, asdx and aryl fill columns 4 to 6, and
 		' arze and arzd fill columns 7 and 8. Columns 7 and 8 are written only when the CallByName
 		' result is above zero; otherwise they keep what the row already held.
-		If arvz = 23 Or arvz = 22 Or arvz = 19 Then
-			ascl.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
-			ascl.fpS.Cells(i, 5).Text = CStr(arzc(j))
-			ascl.fpS.Cells(i, 6).Text = CStr(arzh(j))
+		If i계정 = 23 Or i계정 = 22 Or i계정 = 19 Then
+			frm출력.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
+			frm출력.fpS.Cells(i, 5).Text = CStr(arzc(j))
+			frm출력.fpS.Cells(i, 6).Text = CStr(arzh(j))
 			If CallByName(aryr(j), "", CallType.Get) > 0 Then
-				ascl.fpS.Cells(i, 7).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
-				ascl.fpS.Cells(i, 8).Value = util.drVAL(CStr(arxx(j)), True)
+				frm출력.fpS.Cells(i, 7).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
+				frm출력.fpS.Cells(i, 8).Value = util.drVAL(CStr(arxx(j)), True)
 			End If
 		Else
-			ascl.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
-			ascl.fpS.Cells(i, 5).Text = asdx
-			ascl.fpS.Cells(i, 6).Text = CStr(aryl(j))
+			frm출력.fpS.Cells(i, 4).Value = util.drVAL(util.STRT(CStr(aryr(j)), "", ""), True)
+			frm출력.fpS.Cells(i, 5).Text = asdx
+			frm출력.fpS.Cells(i, 6).Text = CStr(aryl(j))
 			If CallByName(arze(j), "", CallType.Get) > 0 Then
-				ascl.fpS.Cells(i, 7).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
-				ascl.fpS.Cells(i, 8).Value = util.drVAL(CStr(arzd(j)), True)
+				frm출력.fpS.Cells(i, 7).Value = util.drVAL(util.STRT(CStr(arze(j)), "", ""), True)
+				frm출력.fpS.Cells(i, 8).Value = util.drVAL(CStr(arzd(j)), True)
 			End If
 		End If
 		If util.cfg숫자("cbo보건소코드", "0", "") = 1 AndAlso (cb이력제.SelectedIndex = 1 Or cb이력제.SelectedIndex = 6) Then
-			ascl.fpS.Cells(i, 9).Value = arvv
+			frm출력.fpS.Cells(i, 9).Value = arvv
 		Else
-			' Column 9 takes the first "^"-separated part of arvt that is at least 8 characters
+			' Column 9 takes the first "^"-separated part of s적요 that is at least 8 characters
 			' long once trimmed; for "AB^ 12345678 ^X" that is "12345678". When Bor_jubsu참조 is 1,
 			' arvv is written instead, but only if such a part exists.
-			Dim parts() As String = Split(arvt, "^")
+			Dim parts() As String = Split(s적요, "^")
 			For k As Integer = 0 To parts.GetUpperBound(0)
 				If parts(k).Trim.Length >= 8 Then
-					ascl.fpS.Cells(i, 9).CellType = util_Farpoint.TxtCell
+					frm출력.fpS.Cells(i, 9).CellType = util_Farpoint.TxtCell
 					If util.cfg숫자("Bor_jubsu참조", "0", "") = 1 Then
-						ascl.fpS.Cells(i, 9).Value = arvv
+						frm출력.fpS.Cells(i, 9).Value = arvv
 					Else
-						ascl.fpS.Cells(i, 9).Value = parts(k).Trim
+						frm출력.fpS.Cells(i, 9).Value = parts(k).Trim
 					End If
 					Exit For
 				End If
 			Next
 		End If
-		ascl.fpS.Cells(i, 10).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
-		ascl.fpS.Cells(i, 11).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
-		ascl.fpS.Cells(i, 12).Value = asdh
-		ascl.fpS.Cells(i, 13).Value = arwe
+		frm출력.fpS.Cells(i, 10).Text = util.SUBS(CStr(arxr(j)), 1, 6).Trim
+		frm출력.fpS.Cells(i, 11).Text = util.SUBS(CStr(arxr(j)), 11, 10).Trim
+		frm출력.fpS.Cells(i, 12).Value = asdh
+		frm출력.fpS.Cells(i, 13).Value = d행수량
 		' Column 14 is 1 when asae(j) is at most 1 and 2 otherwise. The comparison is late-bound
 		' because Option Strict is Off.
-		ascl.fpS.Cells(i, 14).Value = util.IntIF(asae(j) <= 1, 1, 2)
+		frm출력.fpS.Cells(i, 14).Value = util.IntIF(asae(j) <= 1, 1, 2)
 		' Clears formulas over columns 0 to 14 of this row.
-		ascl.fpS.Cells(i, 0, i, 14).Formula = Nothing
+		frm출력.fpS.Cells(i, 0, i, 14).Formula = Nothing
 	End Sub
 End Class

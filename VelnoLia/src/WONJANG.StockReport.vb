@@ -2,7 +2,7 @@ Partial Public Class WONJANG
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Turns the filtered stock rows in ascw into printable records, then lays them out in ascl. It
+    ''' Turns the filtered stock rows in ascw into printable records, then lays them out in frm출력. It
     ''' runs in two passes. The first pass screens each row, searches the yearly tables for earlier
     ''' billings and stores one Chr(21)-joined string per row in arr2. The second pass sorts those
     ''' strings, builds one column per day and merges the group cells.
@@ -35,14 +35,14 @@ Partial Public Class WONJANG
         cmd = asde.CreateCommand()
         For j = 0 To ascw.DefaultView.Count - 1 'ROW
             row = ascw.DefaultView(j)
-            arwk = row("dd加") : arvo = row("品ipd")
-            arvx = row("dd代dd用") '품목코드
-            arvz = row("dd工dd程dd素") '가공사항
+            arwk = row("dd加") : s전표 = row("品ipd")
+            i순번 = row("dd代dd用") '품목코드
+            i계정 = row("dd工dd程dd素") '가공사항
             ECod = row("dd收dd自dd分") '입고처
-            arwe = row("pc本") : arwg = row("pc工") : arwh = row("pc運") : arwi = row("pc仲")
-            arwa = row("proPART") '공정
-            arwb = row("regPART")
-            arwd = row("proECod")
+            d행수량 = row("pc本") : d행단가 = row("pc工") : arwh = row("pc運") : arwi = row("pc仲")
+            i거래처A = row("proPART") '공정
+            i거래처B = row("regPART")
+            i사원 = row("proECod")
 
             入 = ascy.DefaultView.Find(ECod)
             ' bPf05 starts true, and each following check can only turn it false. A row is kept
@@ -51,39 +51,39 @@ Partial Public Class WONJANG
             ' When config.x사원고정 is positive and the pf05 setting reads 0, only rows whose proECod
             ' equals config.x사원고정 survive.
             If bPf05 AndAlso config.x사원고정 > 0 AndAlso util.cfg숫자("pf05", "0", "") = 0 Then
-                If arwd <> config.x사원고정 Then bPf05 = False
+                If i사원 <> config.x사원고정 Then bPf05 = False
             End If
             ' Rows with neither proPART nor regPART pass only when asco is set. Rows missing ECod
             ' need ascq, and rows missing proECod need ascp.
-            If bPf05 AndAlso (arwa = 0 And arwb = 0) AndAlso Not asco Then
+            If bPf05 AndAlso (i거래처A = 0 And i거래처B = 0) AndAlso Not asco Then
                 bPf05 = False
             End If
             If bPf05 AndAlso ECod = 0 AndAlso Not ascq Then '입고처가 누락된 것
                 bPf05 = False
             End If
-            If bPf05 AndAlso arwd = 0 AndAlso Not ascp Then
+            If bPf05 AndAlso i사원 = 0 AndAlso Not ascp Then
                 bPf05 = False
             End If
             ' Every lookup index is reset to -1, which is the not-found result of DataView.Find,
             ' so a previous row's hits cannot carry over.
             dr1 = -1 : 入 = -1 : dr2 = -1 : dr3 = -1 : dr = -1
-            ' arvz 99 skips all lookups, so the indices stay -1. In that case the row is dropped
-            ' unless asco is set. arvz 98 looks up only proPART.
-            If bPf05 AndAlso (arwa > 0 Or arwb > 0) Then
-                If arvz <> 99 Then
-                    If arvz = 98 Then
-                        dr1 = ascx.DefaultView.Find(arwa)
+            ' i계정 99 skips all lookups, so the indices stay -1. In that case the row is dropped
+            ' unless asco is set. i계정 98 looks up only proPART.
+            If bPf05 AndAlso (i거래처A > 0 Or i거래처B > 0) Then
+                If i계정 <> 99 Then
+                    If i계정 = 98 Then
+                        dr1 = ascx.DefaultView.Find(i거래처A)
                     Else
-                        dr1 = ascx.DefaultView.Find(arwa)
-                        dr2 = ascx.DefaultView.Find(arwb)
+                        dr1 = ascx.DefaultView.Find(i거래처A)
+                        dr2 = ascx.DefaultView.Find(i거래처B)
                         dr3 = ascx.DefaultView.Find(arwc)
                     End If
                 End If
                 If Not asco AndAlso dr1 = -1 AndAlso dr2 = -1 AndAlso dr3 = -1 Then bPf05 = False
             End If
             ' A nonzero proECod must exist in ascz unless ascp is set.
-            If bPf05 AndAlso arwd > 0 Then '재단공정
-                dr = ascz.DefaultView.Find(arwd)
+            If bPf05 AndAlso i사원 > 0 Then '재단공정
+                dr = ascz.DefaultView.Find(i사원)
                 If Not ascp AndAlso dr = -1 Then '거래처공정 - "원단부위"
                     bPf05 = False
                 End If
@@ -112,7 +112,7 @@ Partial Public Class WONJANG
 
                 yyyymm = row("yyyymm")
                 regECod = ECod
-                proPART = arwa
+                proPART = i거래처A
                 found2 = False : found1 = False
                 ' The four billing strings are cleared for each row, because later rows test them
                 ' for emptiness.
@@ -161,7 +161,7 @@ Partial Public Class WONJANG
                     End If : If found2 And found1 Then Exit For
                 Next
                 ' asdj and asdk, passed to F원가마진계산 here, are formatted into the record built next.
-                F원가마진계산(ascf, arvo, arvx, arvz, ECod, arwe, arwg, arwh, arwk, asdn, asdj, asdk, True)
+                F원가마진계산(ascf, s전표, i순번, i계정, ECod, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, True)
 
                 ' The fields are split back by index. Field 0 is a space-joined sort prefix.
                 ' Fields 1 to 3 are the name, color and code. Field 5 is SiCust, 6 is pc運, 7 is
@@ -177,8 +177,8 @@ Partial Public Class WONJANG
         arr2.Sort()
 
 
-        ascl.Text = "원材料0323"
-        ascl.c환경폭디폴트 = "120" '사이즈에_따라_변경되면_안됨. 기존(폭20씩)방식과 다르게, 이번달은 폭10, 전월/전체는 종전방식이라,,, 판단플래그
+        frm출력.Text = "원材料0323"
+        frm출력.c환경폭디폴트 = "120" '사이즈에_따라_변경되면_안됨. 기존(폭20씩)방식과 다르게, 이번달은 폭10, 전월/전체는 종전방식이라,,, 판단플래그
 
         ' Dates are collected one day at a time from dt1 until the year passes asal's year.
         ' Starting on the last day of that year gives exactly one column. Starting in a later year
@@ -195,38 +195,38 @@ Partial Public Class WONJANG
 
         ' The sheet has seven fixed columns, n date columns, then 남 and 비고. For example, n = 31
         ' gives 40 columns, indexed 0 to 39.
-        ascl.fpS.ColumnCount = 7 + colDates.Length + 12 - 10
+        frm출력.fpS.ColumnCount = 7 + colDates.Length + 12 - 10
         ' Each column has five definition slots: slot 0 is the header, slot 1 is the format, and
         ' slots 2 and 4 are blank.
-        ReDim ascl.spFIELD(ascl.fpS.ColumnCount - 1, 4)
-        ascl.spFIELD(0, 0) = "수koku" : ascl.spFIELD(0, 1) = "" : ascl.spFIELD(0, 2) = "" : ascl.spFIELD(0, 4) = ""
-        ascl.spFIELD(1, 0) = "수koku" : ascl.spFIELD(1, 1) = "" : ascl.spFIELD(1, 2) = "" : ascl.spFIELD(1, 4) = ""
-        ascl.spFIELD(2, 0) = "목적量" : ascl.spFIELD(2, 1) = "" : ascl.spFIELD(2, 2) = "" : ascl.spFIELD(2, 4) = ""
-        ascl.spFIELD(3, 0) = "총金" : ascl.spFIELD(3, 1) = "fÏ" & config.xxPICEA : ascl.spFIELD(3, 2) = "" : ascl.spFIELD(3, 4) = ""
-        ascl.spFIELD(4, 0) = "期送" : ascl.spFIELD(4, 1) = "" : ascl.spFIELD(4, 2) = "" : ascl.spFIELD(4, 4) = ""
-        ascl.spFIELD(5, 0) = "支送" : ascl.spFIELD(5, 1) = "fÏ" & config.xxPICEA : ascl.spFIELD(5, 2) = "" : ascl.spFIELD(5, 4) = ""
-        ascl.spFIELD(6, 0) = "계" : ascl.spFIELD(6, 1) = "" : ascl.spFIELD(6, 2) = "" : ascl.spFIELD(6, 4) = ""
+        ReDim frm출력.spFIELD(frm출력.fpS.ColumnCount - 1, 4)
+        frm출력.spFIELD(0, 0) = "수koku" : frm출력.spFIELD(0, 1) = "" : frm출력.spFIELD(0, 2) = "" : frm출력.spFIELD(0, 4) = ""
+        frm출력.spFIELD(1, 0) = "수koku" : frm출력.spFIELD(1, 1) = "" : frm출력.spFIELD(1, 2) = "" : frm출력.spFIELD(1, 4) = ""
+        frm출력.spFIELD(2, 0) = "목적量" : frm출력.spFIELD(2, 1) = "" : frm출력.spFIELD(2, 2) = "" : frm출력.spFIELD(2, 4) = ""
+        frm출력.spFIELD(3, 0) = "총金" : frm출력.spFIELD(3, 1) = "fÏ" & config.xxPICEA : frm출력.spFIELD(3, 2) = "" : frm출력.spFIELD(3, 4) = ""
+        frm출력.spFIELD(4, 0) = "期送" : frm출력.spFIELD(4, 1) = "" : frm출력.spFIELD(4, 2) = "" : frm출력.spFIELD(4, 4) = ""
+        frm출력.spFIELD(5, 0) = "支送" : frm출력.spFIELD(5, 1) = "fÏ" & config.xxPICEA : frm출력.spFIELD(5, 2) = "" : frm출력.spFIELD(5, 4) = ""
+        frm출력.spFIELD(6, 0) = "계" : frm출력.spFIELD(6, 1) = "" : frm출력.spFIELD(6, 2) = "" : frm출력.spFIELD(6, 4) = ""
         ' cols is the first date column, index 7.
         i = 6 : cols = i + 1
         For j = 0 To colDates.Length - 1
-            i = i + 1 : ascl.spFIELD(i, 0) = SUBS(colDates(j), 4, 10000000)
-            ascl.spFIELD(i, 1) = config.xxPICEA : ascl.spFIELD(i, 2) = "" : ascl.spFIELD(i, 4) = ""
+            i = i + 1 : frm출력.spFIELD(i, 0) = SUBS(colDates(j), 4, 10000000)
+            frm출력.spFIELD(i, 1) = config.xxPICEA : frm출력.spFIELD(i, 2) = "" : frm출력.spFIELD(i, 4) = ""
         Next
         ' coln keeps the 남 column index, and 비고 sits at coln + 1.
-        i = i + 1 : coln = i : ascl.spFIELD(i, 0) = "남" : ascl.spFIELD(i, 1) = "" : ascl.spFIELD(i, 2) = "" : ascl.spFIELD(i, 4) = ""
-        i = i + 1 : ascl.spFIELD(i, 0) = "비고" : ascl.spFIELD(i, 1) = "" : ascl.spFIELD(i, 2) = "" : ascl.spFIELD(i, 4) = ""
+        i = i + 1 : coln = i : frm출력.spFIELD(i, 0) = "남" : frm출력.spFIELD(i, 1) = "" : frm출력.spFIELD(i, 2) = "" : frm출력.spFIELD(i, 4) = ""
+        i = i + 1 : frm출력.spFIELD(i, 0) = "비고" : frm출력.spFIELD(i, 1) = "" : frm출력.spFIELD(i, 2) = "" : frm출력.spFIELD(i, 4) = ""
         If True Then
-            ascl.spEXTEND = {{"환경사원", ""},
+            frm출력.spEXTEND = {{"환경사원", ""},
             {"환경잘못", ""},
             {"환경문제", ""}}
         End If
         ' fp정의 runs after spFIELD and spEXTEND are filled, so it sees the complete column
         ' definitions.
-        ascl.fp정의(True, True) : ascl.Title = ascl.Text : ascl.c환경폰트디폴트 = "dD굴,10" : ascl.SubTitle = {util.YEAR4(asak) & " - " & util.YEAR4(asal), ascu}
-        ascl.fpS.RowCount = 0
+        frm출력.fp정의(True, True) : frm출력.Title = frm출력.Text : frm출력.c환경폰트디폴트 = "dD굴,10" : frm출력.SubTitle = {util.YEAR4(asak) & " - " & util.YEAR4(asal), ascu}
+        frm출력.fpS.RowCount = 0
         str = ""
         '=============================주거래처(수koku / 목적地)찾기 ================================
-        ascl.fpS.RowCount = arr2.Count
+        frm출력.fpS.RowCount = arr2.Count
         For j = 0 To arr2.Count - 1
             strPRINT = drSPLIT(arr2(j), Chr(21), 21, 1000)
             ' A new name, color and code key starts a group. br jumps past the previous group's dc
@@ -235,41 +235,41 @@ Partial Public Class WONJANG
             If str <> strPRINT(1) & strPRINT(2) & strPRINT(3) Then 최초 = Nothing : str = strPRINT(1) & strPRINT(2) & strPRINT(3) : br = br + dc : dc = 0
             dc = dc + 1
             최초 = 최초 + drVAL(strPRINT(7), True)
-            ascl.fpS.Cells(j, 0).Text = strPRINT(1) '.Trim
-            ascl.fpS.Cells(j, 1).Text = strPRINT(2) '.Trim
-            ascl.fpS.Cells(j, 2).Text = strPRINT(3) '.Trim
-            ascl.fpS.Cells(br, 3).Text = TRA(최초, config.xxPICEA, "dD굴,18,bold").Trim '합계캘럼
-            ascl.fpS.Cells(j, 4).Text = strPRINT(5) '.Trim
-            ascl.fpS.Cells(j, 5).Text = strPRINT(6) '.Trim
+            frm출력.fpS.Cells(j, 0).Text = strPRINT(1) '.Trim
+            frm출력.fpS.Cells(j, 1).Text = strPRINT(2) '.Trim
+            frm출력.fpS.Cells(j, 2).Text = strPRINT(3) '.Trim
+            frm출력.fpS.Cells(br, 3).Text = TRA(최초, config.xxPICEA, "dD굴,18,bold").Trim '합계캘럼
+            frm출력.fpS.Cells(j, 4).Text = strPRINT(5) '.Trim
+            frm출력.fpS.Cells(j, 5).Text = strPRINT(6) '.Trim
             ' 남 shows asef (field 8), and 비고 shows the quantity (field 19).
-            ascl.fpS.Cells(j, coln).Text = strPRINT(8) '.Trim '남
-            ascl.fpS.Cells(j, coln + 1).Text = strPRINT(19) '.Trim
+            frm출력.fpS.Cells(j, coln).Text = strPRINT(8) '.Trim '남
+            frm출력.fpS.Cells(j, coln + 1).Text = strPRINT(19) '.Trim
             ' The row's quantity goes into the date column whose position matches field 20 within
             ' colDates.
             cc = Array.IndexOf(colDates, strPRINT(20))
 
-            ascl.fpS.Cells(j, cols + cc).Text = TRA(strPRINT(7), config.xxPICEA, "dD굴,18,bold").Trim
+            frm출력.fpS.Cells(j, cols + cc).Text = TRA(strPRINT(7), config.xxPICEA, "dD굴,18,bold").Trim
             '필드 크기만큼 셀 병합
-            ascl.fpS.Cells(br, 0).RowSpan = dc
-            ascl.fpS.Cells(br, 1).RowSpan = dc
-            ascl.fpS.Cells(br, 2).RowSpan = dc
-            ascl.fpS.Cells(br, 3).RowSpan = dc
-            If dc > 1 Then ascl.fpS.Cells(br, 0, br, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top Else ascl.fpS.Cells(br, 0, br, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+            frm출력.fpS.Cells(br, 0).RowSpan = dc
+            frm출력.fpS.Cells(br, 1).RowSpan = dc
+            frm출력.fpS.Cells(br, 2).RowSpan = dc
+            frm출력.fpS.Cells(br, 3).RowSpan = dc
+            If dc > 1 Then frm출력.fpS.Cells(br, 0, br, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top Else frm출력.fpS.Cells(br, 0, br, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Next
-        With ascl.fpS
+        With frm출력.fpS
             ' The LineBorder flags are left, top, right and bottom. Every cell gets right and
             ' bottom lines, and the first column also gets a left line, which forms the grid.
             .Cells(0, 1, .RowCount - 1, .ColumnCount - 1).Border =
                             New FarPoint.Win.LineBorder(System.Drawing.Color.Black, 1, False, False, True, True) '테두리-격자무늬
             .Cells(0, 0, .RowCount - 1, 0).Border =
                             New FarPoint.Win.LineBorder(System.Drawing.Color.Black, 1, True, False, True, True) '테두리-격자무늬
-            ' ascl.pos locates columns by header text, so these ranges follow the headers rather
+            ' frm출력.pos locates columns by header text, so these ranges follow the headers rather
             ' than fixed indexes.
-            .Cells(0, ascl.pos("수koku", True), (.RowCount - 1), ascl.pos("목적量", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-            .Cells(0, ascl.pos("수koku", True), (.RowCount - 1), ascl.pos("목적量", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center '필드 크기만큼 셀 병합
+            .Cells(0, frm출력.pos("수koku", True), (.RowCount - 1), frm출력.pos("목적量", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            .Cells(0, frm출력.pos("수koku", True), (.RowCount - 1), frm출력.pos("목적量", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center '필드 크기만큼 셀 병합
             .Cells(0, cols, (.RowCount - 1), cols + colDates.Length - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
             .Cells(0, cols, (.RowCount - 1), cols + colDates.Length - 1).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center '필드 크기만큼 셀 병합
-            .Cells(0, ascl.pos("비고", True), (.RowCount - 1), ascl.pos("비고", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center '비고는 세로-중간
+            .Cells(0, frm출력.pos("비고", True), (.RowCount - 1), frm출력.pos("비고", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center '비고는 세로-중간
         End With
         ' is출력완료 is set only when a sheet was actually built. Both early exits leave it unchanged.
         is출력완료 = True

@@ -53,9 +53,9 @@ Partial Public Class WONJANG
             For i = 0 To ascw.DefaultView.Count - 1
                 dr = ascw.DefaultView(i)
                 물건번호 = dr("GodsNo")
-                arwa = dr("SO_CUNO")
-                arwb = dr("SO_MECHUL")
-                arwd = dr("SO_SANO")
+                i거래처A = dr("SO_CUNO")
+                i거래처B = dr("SO_MECHUL")
+                i사원 = dr("SO_SANO")
                 '
                 ix = ascy.DefaultView.Find(물건번호)
                 '
@@ -63,14 +63,14 @@ Partial Public Class WONJANG
                 j = True
                 ' When a fixed salesperson is configured and the 사원고정금지 setting is 0, rows of any
                 ' other salesperson are dropped.
-                If j AndAlso config.x사원고정 > 0 AndAlso util.cfg숫자("사원고정금지", "SALEDATE", "") = 0 AndAlso arwd <> config.x사원고정 Then j = False
-                If j AndAlso (arwa = 0 And arwb = 0) Then
+                If j AndAlso config.x사원고정 > 0 AndAlso util.cfg숫자("사원고정금지", "SALEDATE", "") = 0 AndAlso i사원 <> config.x사원고정 Then j = False
+                If j AndAlso (i거래처A = 0 And i거래처B = 0) Then
                     If Not [asco] Then j = False
                 End If
                 If j AndAlso 물건번호 = 0 Then
                     If Not [ascq] Then j = False
                 End If
-                If j AndAlso arwd = 0 Then
+                If j AndAlso i사원 = 0 Then
                     If Not ascp Then j = False
                 End If
                 '
@@ -81,13 +81,13 @@ Partial Public Class WONJANG
                 bb = -1
                 bb2 = -1
                 ' --------- Key search----------------------
-                If j AndAlso (arwa > 0 Or arwb > 0) Then
-                    If arvz <> 99 Then
-                        If arvz = 98 Then ' 거래처
-                            aa1 = ascx.DefaultView.Find(arwa)
+                If j AndAlso (i거래처A > 0 Or i거래처B > 0) Then
+                    If i계정 <> 99 Then
+                        If i계정 = 98 Then ' 거래처
+                            aa1 = ascx.DefaultView.Find(i거래처A)
                         Else
-                            aa1 = ascx.DefaultView.Find(arwa)
-                            aa = ascx.DefaultView.Find(arwb)
+                            aa1 = ascx.DefaultView.Find(i거래처A)
+                            aa = ascx.DefaultView.Find(i거래처B)
                             bb = ascx.DefaultView.Find(arwc)
                         End If
                     End If
@@ -95,8 +95,8 @@ Partial Public Class WONJANG
                         If aa1 = -1 AndAlso aa = -1 AndAlso bb = -1 Then j = False
                     End If
                 End If
-                If j AndAlso arwd > 0 Then
-                    bb2 = ascz.DefaultView.Find(arwd)
+                If j AndAlso i사원 > 0 Then
+                    bb2 = ascz.DefaultView.Find(i사원)
                     If Not ascp Then If bb2 = -1 Then j = False
                 End If
                 ' The part check runs only when the product is found in ascy; a product missing
@@ -135,26 +135,26 @@ Partial Public Class WONJANG
             ' order.
             arl1.Sort()
             '
-            ascl.Text = "서   고"
-            ascl.c환경폭디폴트 = ""
+            frm출력.Text = "서   고"
+            frm출력.c환경폭디폴트 = ""
             ' Each inner array defines one of the eight grid columns by its header text; the
             ' quantity-related columns use the config.xxPICEA number format.
-            ascl.spFIELD = New String(,) {{"출고일", "", "", Nothing, ""}, {"발주번호", "", "", Nothing, ""}, {"물건코드", "", "", Nothing, ""}, {"전표번호", config.xxPICEA, "", Nothing, ""}, {"전표날짜", "", "", Nothing, ""}, {"거래처명", config.xxPICEA, "", Nothing, ""}, {"출고수량", "", "", Nothing, ""}, {"단위", "", "", Nothing, ""}}
+            frm출력.spFIELD = New String(,) {{"출고일", "", "", Nothing, ""}, {"발주번호", "", "", Nothing, ""}, {"물건코드", "", "", Nothing, ""}, {"전표번호", config.xxPICEA, "", Nothing, ""}, {"전표날짜", "", "", Nothing, ""}, {"거래처명", config.xxPICEA, "", Nothing, ""}, {"출고수량", "", "", Nothing, ""}, {"단위", "", "", Nothing, ""}}
 
-            ascl.spEXTEND = New String(,) {{"00000000", ""}, {"00000000", ""}, {"00000000", ""}}
+            frm출력.spEXTEND = New String(,) {{"00000000", ""}, {"00000000", ""}, {"00000000", ""}}
             '
-            ascl.fp정의(True, True)
+            frm출력.fp정의(True, True)
             '
-            ascl.Title = ascl.Text
-            ascl.c환경폰트디폴트 = ""
-            ascl.SubTitle = New String() {util.YEAR4(asak) & " --> " & util.YEAR4(asal), ascu}
-            ascl.fpS.RowCount = 0
+            frm출력.Title = frm출력.Text
+            frm출력.c환경폰트디폴트 = ""
+            frm출력.SubTitle = New String() {util.YEAR4(asak) & " --> " & util.YEAR4(asal), ascu}
+            frm출력.fpS.RowCount = 0
             s = "" '비교자료
             st = ""
             Dim fnt As Font
             fnt = New Font("휴먼옛체", 10, FontStyle.Bold, GraphicsUnit.Point)
             ' One grid row per encoded line.
-            ascl.fpS.RowCount = arl1.Count
+            frm출력.fpS.RowCount = arl1.Count
             For n = 0 To arl1.Count - 1
                 Source = util.drSPLIT(arl1(n), "-", 9, 1000)
                 ' A new group starts when Source(1..3) changes; istart jumps by the previous
@@ -170,29 +170,29 @@ Partial Public Class WONJANG
                 ' The running group total is rewritten into the group's first row on every pass,
                 ' so after the group's last row that cell holds the full sum.
                 sumk = sumk + util.drVAL(Source(6), True)
-                ascl.fpS.Cells(n, 0).Text = Source(1)
-                ascl.fpS.Cells(n, 1).Text = Source(2)
-                ascl.fpS.Cells(n, 2).Text = Source(3)
+                frm출력.fpS.Cells(n, 0).Text = Source(1)
+                frm출력.fpS.Cells(n, 1).Text = Source(2)
+                frm출력.fpS.Cells(n, 2).Text = Source(3)
                 ' ------------- APPEND DATA SHEET -------------
                 '
-                ascl.fpS.Cells(istart, 3).Text = util.TRA(sumk, config.xxPICEA, "", -1, -1).Trim()
-                ascl.fpS.Cells(n, 4).Text = Source(5)
-                ascl.fpS.Cells(n, 5).Text = util.TRA(util.drVAL(Source(6), True), config.xxPICEA, "", -1, -1).Trim()
-                ascl.fpS.Cells(n, 6).Text = Source(7)
-                ascl.fpS.Cells(n, 7).Text = Source(8)
+                frm출력.fpS.Cells(istart, 3).Text = util.TRA(sumk, config.xxPICEA, "", -1, -1).Trim()
+                frm출력.fpS.Cells(n, 4).Text = Source(5)
+                frm출력.fpS.Cells(n, 5).Text = util.TRA(util.drVAL(Source(6), True), config.xxPICEA, "", -1, -1).Trim()
+                frm출력.fpS.Cells(n, 6).Text = Source(7)
+                frm출력.fpS.Cells(n, 7).Text = Source(8)
                 '  ------------ RowSpan ----------
-                ascl.fpS.Cells(istart, 0).RowSpan = aa3
-                ascl.fpS.Cells(istart, 1).RowSpan = aa3
-                ascl.fpS.Cells(istart, 2).RowSpan = aa3
-                ascl.fpS.Cells(istart, 3).RowSpan = aa3
+                frm출력.fpS.Cells(istart, 0).RowSpan = aa3
+                frm출력.fpS.Cells(istart, 1).RowSpan = aa3
+                frm출력.fpS.Cells(istart, 2).RowSpan = aa3
+                frm출력.fpS.Cells(istart, 3).RowSpan = aa3
                 ' Merged groups align to the top; single rows stay centred.
                 If aa3 > 1 Then
-                    ascl.fpS.Cells(istart, 0, istart, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top
+                    frm출력.fpS.Cells(istart, 0, istart, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top
                 Else
-                    ascl.fpS.Cells(istart, 0, istart, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+                    frm출력.fpS.Cells(istart, 0, istart, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
                 End If
             Next
-            With ascl.fpS
+            With frm출력.fpS
                 ' Every column gets top and bottom lines; only column 0 also gets a left line,
                 ' closing the table's left edge.
                 .Cells(0, 1, .RowCount - 1, .ColumnCount - 1).Border = _
@@ -200,11 +200,11 @@ Partial Public Class WONJANG
                 .Cells(0, 0, .RowCount - 1, 0).Border = _
                     New FarPoint.Win.LineBorder(System.Drawing.Color.Black, 1, True, False, True, True)
                 ' pos finds a column index by its header text.
-                .Cells(0, ascl.pos("출고수량", True), .RowCount - 1, ascl.pos("출고수량", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-                .Cells(0, ascl.pos("출고수량", True), .RowCount - 1, ascl.pos("출고수량", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
-                .Cells(0, ascl.pos("매출단가", True), .RowCount - 1, ascl.pos("매출단가", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-                .Cells(0, ascl.pos("매출단가", True), .RowCount - 1, ascl.pos("매출단가", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
-                .Cells(0, ascl.pos("매출금액", True), .RowCount - 1, ascl.pos("매출금액", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+                .Cells(0, frm출력.pos("출고수량", True), .RowCount - 1, frm출력.pos("출고수량", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+                .Cells(0, frm출력.pos("출고수량", True), .RowCount - 1, frm출력.pos("출고수량", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+                .Cells(0, frm출력.pos("매출단가", True), .RowCount - 1, frm출력.pos("매출단가", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+                .Cells(0, frm출력.pos("매출단가", True), .RowCount - 1, frm출력.pos("매출단가", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+                .Cells(0, frm출력.pos("매출금액", True), .RowCount - 1, frm출력.pos("매출금액", True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
             End With
             '
             fnt.Dispose()

@@ -8,13 +8,13 @@ Imports Microsoft.VisualBasic.Compatibility
 Partial Public Class WONJANG
     Inherits System.Windows.Forms.Form
 
-    Private arvw As Integer
-    Private arvx As Integer
-    Private arwa As Integer
-    Private arwb As Integer
-    Private arwd As Integer
+    Private i품목 As Integer
+    Private i순번 As Integer
+    Private i거래처A As Integer
+    Private i거래처B As Integer
+    Private i사원 As Integer
     Private arwf As Decimal
-    Private arwg As Decimal
+    Private d행단가 As Decimal
     Private arwh As Decimal
     Private arwi As Decimal
     Private arwk As Integer
@@ -37,7 +37,7 @@ Partial Public Class WONJANG
     Private asbm As Decimal
     Private asbt As Decimal
     Private asbu As String
-    Private asbz As Integer
+    Private i현재행 As Integer
     Private ascf As CDatePrice
     ''' <summary>
     ''' asdg to asdt are the figures of the line being printed. Most are set again on every call,
@@ -61,7 +61,7 @@ Partial Public Class WONJANG
     Private asdy As String
     Private asdz As String
     Private asea As String
-    Private aseb As String
+    Private s사원명 As String
     Private asec As String
     Private ased As String
     Private asee As String
@@ -71,10 +71,10 @@ Partial Public Class WONJANG
 #Region "--------원 장 입 력-----------"
 
     ''' <summary>
-    ''' Fills one print line for the row at asbz. It first searches earlier years for history text,
-    ''' then sets amounts and remark text according to the kind code arvz, writes the year columns
+    ''' Fills one print line for the row at i현재행. It first searches earlier years for history text,
+    ''' then sets amounts and remark text according to the kind code i계정, writes the year columns
     ''' at grid row xROWC, and finally hands the row either to a history routine or to F출력행채우기. In
-    ''' merged mode it can move asbz forward over several rows.
+    ''' merged mode it can move i현재행 forward over several rows.
     ''' </summary>
     Private Sub F원장행채우기(ByVal oConn As OleDbConnection, ByVal xROWC As Integer) '원장입력
         Dim sCMD As OleDbCommand
@@ -114,15 +114,15 @@ Partial Public Class WONJANG
 
         ' X1, X2 and X3 record whether the REQQT2, REQQT4 and REQQT5 columns are printed. X3 gates
         ' the history search, and X1 and X2 decide whether one finding is enough to stop it.
-        X1 = util.HSCAN(ascl.spFIELD, "REQQT2") > -1
-        X2 = util.HSCAN(ascl.spFIELD, "REQQT4") > -1
-        X3 = util.HSCAN(ascl.spFIELD, "REQQT5") > -1
+        X1 = util.HSCAN(frm출력.spFIELD, "REQQT2") > -1
+        X2 = util.HSCAN(frm출력.spFIELD, "REQQT4") > -1
+        X3 = util.HSCAN(frm출력.spFIELD, "REQQT5") > -1
 
-        If X3 And util.ASCAN(New Integer() {1, 2, 3, 4, 14}, arvz) > -1 And rd개별처리.Checked Then
-            sINQYY = CStr(arwu(asbz))
-            nREQSQ = CInt(arxe(asbz))
-            nINQNO = CInt(arxb(asbz))
-            nSRSQ2 = CInt(arxa(asbz))
+        If X3 And util.ASCAN(New Integer() {1, 2, 3, 4, 14}, i계정) > -1 And rd개별처리.Checked Then
+            sINQYY = CStr(arwu(i현재행))
+            nREQSQ = CInt(arxe(i현재행))
+            nINQNO = CInt(arxb(i현재행))
+            nSRSQ2 = CInt(arxa(i현재행))
             z2 = False
             ased = ""
             asee = ""
@@ -192,31 +192,31 @@ Partial Public Class WONJANG
 
         ' asdj from this call is added to the three running totals for the row. The merge loop
         ' below calls F원가마진계산 again for each row it takes in.
-        F원가마진계산(ascf, arvo, arvx, arvz, arvw, arwe, arwg, arwh, arwk, asdn, asdj, asdk, False)
+        F원가마진계산(ascf, s전표, i순번, i계정, i품목, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, False)
         asbt += asdj
         asbm += asdj
         asbf += asdj
 
-        ' arwa above zero uses the stored text from aryv. If that is empty, it builds a
-        ' price-change note, for example arwa 1200 gives " 단가변경 : 1200원", except for kinds 10, 15
+        ' i거래처A above zero uses the stored text from aryv. If that is empty, it builds a
+        ' price-change note, for example i거래처A 1200 gives " 단가변경 : 1200원", except for kinds 10, 15
         ' and 7.
-        If arwa > 0 Then
-            asdx = CStr(aryv(asbz))
-            If util.EMPTY(asdx) And arvz <> 10 And arvz <> 15 And arvz <> 7 Then
-                asdx = " 단가변경 : " & CStr(arwa) & "원"
+        If i거래처A > 0 Then
+            asdx = CStr(aryv(i현재행))
+            If util.EMPTY(asdx) And i계정 <> 10 And i계정 <> 15 And i계정 <> 7 Then
+                asdx = " 단가변경 : " & CStr(i거래처A) & "원"
             End If
         Else
             asdx = ""
         End If
 
-        ' arvw above zero takes three stored texts, and an empty asdz falls back to the same kind
-        ' of note built from arvw.
-        If arvw > 0 Then
-            asdy = CStr(arxo(asbz))
-            asdz = CStr(arxm(asbz))
-            asea = CStr(arxn(asbz))
+        ' i품목 above zero takes three stored texts, and an empty asdz falls back to the same kind
+        ' of note built from i품목.
+        If i품목 > 0 Then
+            asdy = CStr(arxo(i현재행))
+            asdz = CStr(arxm(i현재행))
+            asea = CStr(arxn(i현재행))
             If util.EMPTY(asdz) Then
-                asdz = " 단가변경 : " & CStr(arvw) & "원"
+                asdz = " 단가변경 : " & CStr(i품목) & "원"
             End If
         Else
             asdy = ""
@@ -224,62 +224,62 @@ Partial Public Class WONJANG
             asea = ""
         End If
 
-        If arvz = 99 Or arvz = 98 Then
-            asdu = arvt.Trim() + "" + arxw(asbz)
+        If i계정 = 99 Or i계정 = 98 Then
+            asdu = s적요.Trim() + "" + arxw(i현재행)
         Else
-            asdu = arvt
+            asdu = s적요
         End If
 
-        ' arwd above zero uses the text from aryw and falls back to DBUtil.SaRead when that is
+        ' i사원 above zero uses the text from aryw and falls back to DBUtil.SaRead when that is
         ' empty.
-        If arwd > 0 Then
-            aseb = CStr(aryw(asbz))
-            If util.EMPTY(aseb) Then
-                aseb = CStr(DBUtil.SaRead("", arwd, False))
+        If i사원 > 0 Then
+            s사원명 = CStr(aryw(i현재행))
+            If util.EMPTY(s사원명) Then
+                s사원명 = CStr(DBUtil.SaRead("", i사원, False))
             End If
         Else
-            aseb = ""
+            s사원명 = ""
         End If
 
         ' These are the default line figures. asdp is the absolute amount and asdr is the amount
         ' plus arwi, so arwh -500 and arwi 50 give asdo -500, asdp 500 and asdr -450.
-        asdg = arwe
+        asdg = d행수량
         asdh = arwf
-        asdi = arwg
+        asdi = d행단가
         asdo = arwh
         asdp = util.ABS(arwh)
         asdq = arwi
         asdr = arwh + arwi
 
-        ' Both values are a per-row list entry times the quantity, so an entry of 300 and arwe 4
+        ' Both values are a per-row list entry times the quantity, so an entry of 300 and d행수량 4
         ' give 1200.
-        asds = asac(asbz) * arwe
-        asdt = arzw(asbz) * arwe
+        asds = asac(i현재행) * d행수량
+        asdt = arzw(i현재행) * d행수량
 
-        asdv = util.StrIF(arvx > 0, util.drSTR(arvx, 7), "")
+        asdv = util.StrIF(i순번 > 0, util.drSTR(i순번, 7), "")
 
-        ' For kinds 5, 6 and 9 the quantity and arwg columns are zeroed before F합계누적.
-        If arvz = 5 Or arvz = 6 Or arvz = 9 Then
+        ' For kinds 5, 6 and 9 the quantity and d행단가 columns are zeroed before F합계누적.
+        If i계정 = 5 Or i계정 = 6 Or i계정 = 9 Then
             asdg = 0
             asdi = 0
             F합계누적()
-        ElseIf arvz = 7 Or arvz = 8 Or asay = -4 Then
+        ElseIf i계정 = 7 Or i계정 = 8 Or asay = -4 Then
 
-            If arvz = 7 Or arvz = 8 Then
+            If i계정 = 7 Or i계정 = 8 Then
                 '계약변경인 경우
-                asdz = MainUt.BISTR(CInt(arwe), 5, 0, "")
-            ElseIf ILUTIL.is경비계정(CInt(arwe)) Then
-                asdz = MainUt.GURSTR_Full(CInt(arwe))
-                asdx = asdx & "" & util.TRIM(CStr(arzc(asbz))) & ""
+                asdz = MainUt.BISTR(CInt(d행수량), 5, 0, "")
+            ElseIf ILUTIL.is경비계정(CInt(d행수량)) Then
+                asdz = MainUt.GURSTR_Full(CInt(d행수량))
+                asdx = asdx & "" & util.TRIM(CStr(arzc(i현재행))) & ""
                 asdq = 0
                 asdr = arwh
-            ElseIf ILUTIL.is경비계정(CInt(arwg)) Then
-                asdz = MainUt.GURSTR_Full(CInt(arwg))
-                asdx = asdx & "" & util.TRIM(CStr(arzc(asbz))) & ""
+            ElseIf ILUTIL.is경비계정(CInt(d행단가)) Then
+                asdz = MainUt.GURSTR_Full(CInt(d행단가))
+                asdx = asdx & "" & util.TRIM(CStr(arzc(i현재행))) & ""
                 asdq = 0
 
                 ' Kinds 12 and 30 print the amount with its sign reversed.
-                If arvz = 12 Or arvz = 30 Then
+                If i계정 = 12 Or i계정 = 30 Then
                     asdo = arwh * -1
                     asdr = arwh * -1
                 Else
@@ -287,12 +287,12 @@ Partial Public Class WONJANG
                     asdr = arwh
                 End If
 
-            ElseIf (arvz = 11 Or arvz = 12) And arwi <> 0 Then
+            ElseIf (i계정 = 11 Or i계정 = 12) And arwi <> 0 Then
                 ' asea keeps both arwh+arwi and arwh before arwh is replaced by arwi. These fields
                 ' stay changed after the method ends, so arwh 1000 and arwi 200 give asea from
                 ' 1200 and 1000, then arwh 200 and arwi 0, and asdo and asdr 200.
                 asdz = MainUt.BISTR(23, 5, 0, "")
-                asdx = util.TRIM(CStr(arzc(asbz))) & "" & asdx & ""
+                asdx = util.TRIM(CStr(arzc(i현재행))) & "" & asdx & ""
                 asea = util.TRG(arwh + arwi, config.xxPICGUM, "").Trim() & "" & util.TRG(arwh, config.xxPICGUM, "").Trim() & ""
                 arwh = arwi
                 arwi = 0
@@ -304,51 +304,51 @@ Partial Public Class WONJANG
                 asdz = ""
             End If
 
-            ' Every branch of this group zeroes the quantity and arwg columns and then calls F합계누적.
+            ' Every branch of this group zeroes the quantity and d행단가 columns and then calls F합계누적.
             asdg = 0
             asdi = 0
             F합계누적()
         Else
-            If util.ASCAN(New Integer() {11, 12, 28, 31}, arvz) > -1 Then
-                asdz = "" & util.TRIM(CStr(arzc(asbz))) & ""
+            If util.ASCAN(New Integer() {11, 12, 28, 31}, i계정) > -1 Then
+                asdz = "" & util.TRIM(CStr(arzc(i현재행))) & ""
                 asdg = 0
                 asdi = 0
                 F합계누적()
-            ElseIf util.ASCAN(New Integer() {29}, arvz) > -1 Then
+            ElseIf util.ASCAN(New Integer() {29}, i계정) > -1 Then
                 asdg = 0
                 asdi = 0
-                ' arwe is used as an index into config.GURARR only from 1 up to its last index;
+                ' d행수량 is used as an index into config.GURARR only from 1 up to its last index;
                 ' otherwise the raw number is printed.
-                If arwe <= 0 Or arwe >= config.GURARR.Length Then
-                    asdz = "" & util.PSTR(arwe) & ""
+                If d행수량 <= 0 Or d행수량 >= config.GURARR.Length Then
+                    asdz = "" & util.PSTR(d행수량) & ""
                 Else
-                    asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(arwe)), 6, 16), "", "") & ""
+                    asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(d행수량)), 6, 16), "", "") & ""
                 End If
                 F합계누적()
-            ElseIf util.ASCAN(New Integer() {30}, arvz) > -1 Then
+            ElseIf util.ASCAN(New Integer() {30}, i계정) > -1 Then
                 asdg = 0
                 asdi = 0
-                If arwg <= 0 Or arwg >= config.GURARR.Length Then
-                    asdz = "" & util.PSTR(arwg) & ""
+                If d행단가 <= 0 Or d행단가 >= config.GURARR.Length Then
+                    asdz = "" & util.PSTR(d행단가) & ""
                 Else
-                    asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(arwg)), 6, 16), "", "") & ""
+                    asdz = "" & util.STRT(util.SUBS(config.GURARR(CInt(d행단가)), 6, 16), "", "") & ""
                 End If
                 F합계누적()
             Else
-                If util.HSCAN(ascl.spFIELD, "REQQT2") > -1 Then
+                If util.HSCAN(frm출력.spFIELD, "REQQT2") > -1 Then
                     asdl = 7
                 End If
-                If util.HSCAN(ascl.spFIELD, "REQQT3") > -1 Then
+                If util.HSCAN(frm출력.spFIELD, "REQQT3") > -1 Then
                     asdm = 7
                 End If
                 ' asdw is set only when the query returns a row, so with no match it keeps its
                 ' previous value.
-                If util.HSCAN(ascl.spFIELD, "REQQT4") > -1 Then
+                If util.HSCAN(frm출력.spFIELD, "REQQT4") > -1 Then
                     sCMD.CommandText = _
-                      "select REQQT4 from " & util.YEAR4(arvo) & " where " + _
-                      "  ARV11=" & CStr(arvz) & _
-                      " and ARV12=" & CStr(arwa) & _
-                      " and ARV13=" & CStr(arvx)
+                      "select REQQT4 from " & util.YEAR4(s전표) & " where " + _
+                      "  ARV11=" & CStr(i계정) & _
+                      " and ARV12=" & CStr(i거래처A) & _
+                      " and ARV13=" & CStr(i순번)
                     rdr = sCMD.ExecuteReader()
                     If rdr.Read() Then
                         asdw = util.NullToStr(rdr("REQQT4"))
@@ -356,16 +356,16 @@ Partial Public Class WONJANG
                     rdr.Close()
                 End If
 
-                ' Merged mode adds up consecutive rows while arvo, arvz, arvx, arwa and arwb stay
+                ' Merged mode adds up consecutive rows while s전표, i계정, i순번, i거래처A and i거래처B stay
                 ' the same, and prints them as one line.
                 If rd건별처리.Checked Then   '건별처리
                     '건별처리인 경우, 조건이 같으면 다 읽어서 한줄에 처리한다.
 
-                    asbu = arvo
-                    nArvx0 = arvx
-                    nArvz0 = arvz
-                    nArwa0 = arwa
-                    nArwb0 = arwb
+                    asbu = s전표
+                    nArvx0 = i순번
+                    nArvz0 = i계정
+                    nArwa0 = i거래처A
+                    nArwb0 = i거래처B
                     nCnt = 0
                     asdg = 0
                     asdo = 0
@@ -375,38 +375,38 @@ Partial Public Class WONJANG
                     asds = 0
                     asdt = 0
 
-                    Do While arvo = asbu
-                        iCtl = asbz
+                    Do While s전표 = asbu
+                        iCtl = i현재행
                         nCnt = nCnt + 1
                         ' The change header is built from the first merged row only.
                         If nCnt = 1 Then
-                            If arzc(asbz).Trim() <> "" Then
-                                asdz = "건변경 " & util.STRZERO(nArvx0, 3) & "" & arzc(asbz).Trim() & "" & util.TRIM(CStr(arxm(asbz))) & "" & util.TRA(arwg, config.xxPICPR, "", -1, -1).Trim() & "" & util.TRA(arwe, config.xxPICEA, "", -1, -1).Trim()
+                            If arzc(i현재행).Trim() <> "" Then
+                                asdz = "건변경 " & util.STRZERO(nArvx0, 3) & "" & arzc(i현재행).Trim() & "" & util.TRIM(CStr(arxm(i현재행))) & "" & util.TRA(d행단가, config.xxPICPR, "", -1, -1).Trim() & "" & util.TRA(d행수량, config.xxPICEA, "", -1, -1).Trim()
                             Else
-                                asdz = "건변경 " & util.STRZERO(nArvx0, 3) & "" & util.TRIM(CStr(arxm(asbz))) & "" & util.TRA(arwg, config.xxPICPR, "", -1, -1).Trim() & "" & util.TRA(arwe, config.xxPICEA, "", -1, -1).Trim()
+                                asdz = "건변경 " & util.STRZERO(nArvx0, 3) & "" & util.TRIM(CStr(arxm(i현재행))) & "" & util.TRA(d행단가, config.xxPICPR, "", -1, -1).Trim() & "" & util.TRA(d행수량, config.xxPICEA, "", -1, -1).Trim()
                             End If
                         End If
 
-                        ' The quantity is added unless the 여비 setting is non-zero and arvw is in
+                        ' The quantity is added unless the 여비 setting is non-zero and i품목 is in
                         ' config.x특수목적_비품목코드.
-                        If util.cfg숫자("Account", "여비", "") = 0 Or Array.IndexOf(config.x특수목적_비품목코드, arvw) = -1 Then
-                            asdg = asdg + arwe
+                        If util.cfg숫자("Account", "여비", "") = 0 Or Array.IndexOf(config.x특수목적_비품목코드, i품목) = -1 Then
+                            asdg = asdg + d행수량
                         End If
 
                         asdo = asdo + arwh
                         asdp = asdp + util.ABS(arwh)
                         asdq = asdq + arwi
                         ' Kinds 17 to 19 subtract arwi from the amount instead of adding it.
-                        If arvz = 17 Or arvz = 18 Or arvz = 19 Then
+                        If i계정 = 17 Or i계정 = 18 Or i계정 = 19 Then
                             asdr = asdr + (arwh - arwi)
                         Else
                             asdr = asdr + (arwh + arwi)
                         End If
 
-                        asds = asds + asac(asbz) * arwe
-                        asdt = asdt + arzw(asbz) * arwe
+                        asds = asds + asac(i현재행) * d행수량
+                        asdt = asdt + arzw(i현재행) * d행수량
 
-                        F원가마진계산(ascf, arvo, arvx, arvz, arvw, arwe, arwg, arwh, arwk, asdn, asdj, asdk, False)
+                        F원가마진계산(ascf, s전표, i순번, i계정, i품목, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, False)
                         nSumReqAmt = nSumReqAmt + asdj
                         If nCnt > 1 Then
                             asbt = asbt + asdj
@@ -414,20 +414,20 @@ Partial Public Class WONJANG
                             asbf = asbf + asdj
                         End If
                         F합계누적()
-                        ' When the next row is past the end or any key differs, asbz goes back to
-                        ' the last row merged and that row is reloaded, so asbz is left on the
+                        ' When the next row is past the end or any key differs, i현재행 goes back to
+                        ' the last row merged and that row is reloaded, so i현재행 is left on the
                         ' last row that was consumed.
-                        asbz = asbz + 1
-                        If asbz > arwu.Count - 1 Then
-                            asbz = iCtl
-                            F현재행읽기(asbz)
+                        i현재행 = i현재행 + 1
+                        If i현재행 > arwu.Count - 1 Then
+                            i현재행 = iCtl
+                            F현재행읽기(i현재행)
                             Exit Do
                         End If
-                        F현재행읽기(asbz)
-                        If arvo <> asbu Or nArvz0 <> arvz Or _
-                            nArvx0 <> arvx Or nArwa0 <> arwa Or nArwb0 <> arwb Then
-                            asbz = iCtl
-                            F현재행읽기(asbz)
+                        F현재행읽기(i현재행)
+                        If s전표 <> asbu Or nArvz0 <> i계정 Or _
+                            nArvx0 <> i순번 Or nArwa0 <> i거래처A Or nArwb0 <> i거래처B Then
+                            i현재행 = iCtl
+                            F현재행읽기(i현재행)
                             Exit Do
                         End If
                     Loop
@@ -450,9 +450,9 @@ Partial Public Class WONJANG
                     ' For kinds 17 to 19 the rate is arwi as a percentage of arwh (0 when arwh is
                     ' 0), and the printed amount is arwh less arwi, so 2000 and 100 give 5 and
                     ' 1900.
-                    If arvz = 17 Or arvz = 18 Or arvz = 19 Then
-                        If arwb > 0 Then
-                            asdu = "" & util.TRIM(CStr(arzc(asbz))) & "" & arvt
+                    If i계정 = 17 Or i계정 = 18 Or i계정 = 19 Then
+                        If i거래처B > 0 Then
+                            asdu = "" & util.TRIM(CStr(arzc(i현재행))) & "" & s적요
                         End If
                         If arwh = 0 Then
                             nRate = 0
@@ -461,25 +461,25 @@ Partial Public Class WONJANG
                         End If
                         asdr = arwh - arwi
                         asec = util.TRA(nRate, "", "", -1, -1)
-                    ElseIf arvz = 20 Or arvz = 22 Or arvz = 23 Or arvz = 26 Then
-                        asdu = "" & util.TRIM(CStr(arzc(asbz))) & "" & arvt
+                    ElseIf i계정 = 20 Or i계정 = 22 Or i계정 = 23 Or i계정 = 26 Then
+                        asdu = "" & util.TRIM(CStr(arzc(i현재행))) & "" & s적요
                     End If
                     F합계누적()
                 End If
             End If
         End If
 
-        ' The year text of arvo goes into four columns of grid row xROWC, and the fourth column
+        ' The year text of s전표 goes into four columns of grid row xROWC, and the fourth column
         ' keeps only its first 7 characters.
-        ascl.fpS.Cells(xROWC, ascl.pos("", True)).Text = util.YEAR4(arvo)
-        ascl.fpS.Cells(xROWC, ascl.pos("", True)).Text = util.YEAR4(arvo) & "" & util.PSTR(arvx)
-        ascl.fpS.Cells(xROWC, ascl.pos("", True)).Text = util.YEAR4(arvo)
-        ascl.fpS.Cells(xROWC, ascl.pos("", True)).Text = util.drLEFT(util.YEAR4(arvo), 7)
+        frm출력.fpS.Cells(xROWC, frm출력.pos("", True)).Text = util.YEAR4(s전표)
+        frm출력.fpS.Cells(xROWC, frm출력.pos("", True)).Text = util.YEAR4(s전표) & "" & util.PSTR(i순번)
+        frm출력.fpS.Cells(xROWC, frm출력.pos("", True)).Text = util.YEAR4(s전표)
+        frm출력.fpS.Cells(xROWC, frm출력.pos("", True)).Text = util.drLEFT(util.YEAR4(s전표), 7)
 
         iWhere = xROWC
-        ' In merged mode F출력행채우기 gets the row position asbz instead of the grid row.
+        ' In merged mode F출력행채우기 gets the row position i현재행 instead of the grid row.
         If rd건별처리.Checked Then '건별처리의 경우
-            iWhere = asbz
+            iWhere = i현재행
         End If
 
         ' Each history choice returns before F출력행채우기. F출력행채우기 runs only when the check box is off or the
