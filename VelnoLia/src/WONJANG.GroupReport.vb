@@ -98,7 +98,7 @@ Partial Public Class WONJANG
                 i거래처A = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620240)))
                 i거래처B = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620252)))
                 i사원 = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620268)))
-                idxPARTNO = ascy.DefaultView.Find(QQIN_PART)
+                idxPARTNO = dt품목.DefaultView.Find(QQIN_PART)
 
                 ' GB_출력 starts True and each check below can only clear it; once it is False, the
                 ' later checks are skipped by their GB_출력 guard.
@@ -108,16 +108,16 @@ Partial Public Class WONJANG
                 If GB_출력 AndAlso config.x사원고정 > 0 AndAlso cfg숫자(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620276), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620296), "") = 0 AndAlso i사원 <> config.x사원고정 Then
                     GB_출력 = False
                 End If
-                ' A row with both i거래처A and i거래처B at zero is kept only when asco is set.
-                If GB_출력 AndAlso (i거래처A = 0 And i거래처B = 0) AndAlso Not asco Then
+                ' A row with both i거래처A and i거래처B at zero is kept only when is거래처전체 is set.
+                If GB_출력 AndAlso (i거래처A = 0 And i거래처B = 0) AndAlso Not is거래처전체 Then
                     GB_출력 = False
                 End If
-                ' A row with QQIN_PART at zero is kept only when ascq is set.
-                If GB_출력 AndAlso QQIN_PART = 0 AndAlso Not ascq Then
+                ' A row with QQIN_PART at zero is kept only when is품목전체 is set.
+                If GB_출력 AndAlso QQIN_PART = 0 AndAlso Not is품목전체 Then
                     GB_출력 = False
                 End If
-                ' A row with i사원 at zero is kept only when ascp is set.
-                If GB_출력 AndAlso i사원 = 0 AndAlso Not ascp Then
+                ' A row with i사원 at zero is kept only when is사원전체 is set.
+                If GB_출력 AndAlso i사원 = 0 AndAlso Not is사원전체 Then
                     GB_출력 = False
                 End If
 
@@ -131,37 +131,37 @@ Partial Public Class WONJANG
                 idxEMPNO = -1
 
                 ' When i계정 is 99, no lookup runs and all indexes stay -1. When it is 98, only
-                ' i거래처A is looked up in ascx. Any other value looks up i거래처A, i거래처B and arwc, and one
-                ' hit among them is enough. For example, i계정 98 with i거래처A absent from ascx leaves
-                ' all three at -1, so the row is dropped unless asco is set.
+                ' i거래처A is looked up in dt거래처. Any other value looks up i거래처A, i거래처B and i거래처C, and one
+                ' hit among them is enough. For example, i계정 98 with i거래처A absent from dt거래처 leaves
+                ' all three at -1, so the row is dropped unless is거래처전체 is set.
                 If GB_출력 AndAlso (i거래처A > 0 Or i거래처B > 0) Then
                     If i계정 <> 99 Then
                         If i계정 = 98 Then
-                            idxCUSTNO = ascx.DefaultView.Find(i거래처A)
+                            idxCUSTNO = dt거래처.DefaultView.Find(i거래처A)
                         Else
-                            idxCUSTNO = ascx.DefaultView.Find(i거래처A)
-                            idxCUSTNO2 = ascx.DefaultView.Find(i거래처B)
-                            idxCUSTNO3 = ascx.DefaultView.Find(arwc)
+                            idxCUSTNO = dt거래처.DefaultView.Find(i거래처A)
+                            idxCUSTNO2 = dt거래처.DefaultView.Find(i거래처B)
+                            idxCUSTNO3 = dt거래처.DefaultView.Find(i거래처C)
                         End If
                     End If
-                    If Not asco AndAlso idxCUSTNO = -1 AndAlso idxCUSTNO2 = -1 AndAlso idxCUSTNO3 = -1 Then
+                    If Not is거래처전체 AndAlso idxCUSTNO = -1 AndAlso idxCUSTNO2 = -1 AndAlso idxCUSTNO3 = -1 Then
                         GB_출력 = False
                     End If
                 End If
 
-                ' An employee number that is missing from ascz drops the row unless ascp is set.
+                ' An employee number that is missing from dt사원 drops the row unless is사원전체 is set.
                 If GB_출력 AndAlso i사원 > 0 Then
-                    idxEMPNO = ascz.DefaultView.Find(i사원)
-                    If Not ascp AndAlso idxEMPNO = -1 Then
+                    idxEMPNO = dt사원.DefaultView.Find(i사원)
+                    If Not is사원전체 AndAlso idxEMPNO = -1 Then
                         GB_출력 = False
                     End If
                 End If
 
-                ' A part found in ascy is checked further, with its sub-number, through
-                ' MainUt.PART_FOUND. A part that is not found in the ascy view is not dropped
+                ' A part found in dt품목 is checked further, with its sub-number, through
+                ' MainUt.PART_FOUND. A part that is not found in the dt품목 view is not dropped
                 ' here.
                 If GB_출력 AndAlso QQIN_PART > 0 Then
-                    idxPARTNO = ascy.DefaultView.Find(QQIN_PART)
+                    idxPARTNO = dt품목.DefaultView.Find(QQIN_PART)
                     If idxPARTNO > -1 Then
                         QQIN_PARTSUB = CInt(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3620302)))
                         If Not MainUt.PART_FOUND(QQIN_PART, QQIN_PARTSUB) Then
@@ -171,7 +171,7 @@ Partial Public Class WONJANG
                 End If
 
                 ' Only rows with QQIN_PART above zero are turned into report lines, so rows kept
-                ' by ascq with part zero still never reach Dlst.
+                ' by is품목전체 with part zero still never reach Dlst.
                 If GB_출력 AndAlso QQIN_PART > 0 Then
                     ' The kind column chooses which set of columns supplies the description, the
                     ' note and the five values. Both branches fill the same variables, so the line
@@ -396,8 +396,8 @@ Partial Public Class WONJANG
         frm출력.c환경폰트디폴트 = "굴림,9,Normal,ANSI_CHARSET"
 
         ' The subtitle shows the year of asak and the year of asal joined by the separator string,
-        ' with ascu as a second entry.
-        frm출력.SubTitle = {YEAR4(asak) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622122) & YEAR4(asal), ascu}
+        ' with s사원범위 as a second entry.
+        frm출력.SubTitle = {YEAR4(asak) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622122) & YEAR4(asal), s사원범위}
 
         ' Reset to 0, then sized to Dlst.Count, so there is one sheet row per report line.
         frm출력.fpS.RowCount = 0

@@ -292,24 +292,24 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Opens the customer lookup starting from the text in the start box. A positive id in
-    ''' result(0) narrows the range to that one customer, keeps the id in asbw and checks the
+    ''' result(0) narrows the range to that one customer, keeps the id in i선택거래처코드 and checks the
     ''' single-customer option.
     ''' </summary>
     Private Sub bt거래처_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt거래처.Click
         Dim result() As String
         Me.Cursor = Cursors.WaitCursor
-        asbw = 0
+        i선택거래처코드 = 0
         result = CType(G_EDIT(0, CType(tb거래처시작범위.Text, System.String), False, ascd, False, False), String())
 
         ' The lookup receives the flag value from before this line. Button clicks after the first
         ' pass True, while tb거래처시작범위_KeyDown clears it first so an Enter key passes False.
         ascd = True
 
-        ' A zero or negative id leaves both boxes unchanged and asbw at 0.
+        ' A zero or negative id leaves both boxes unchanged and i선택거래처코드 at 0.
         If CType(result(0), Double) > 0 Then
             tb거래처시작범위.Text = result(1)
             tb거래처끝범위.Text = result(1)
-            asbw = CType(result(0), Integer)
+            i선택거래처코드 = CType(result(0), Integer)
             bt인쇄.Focus()
             ck개별거래처.Checked = True
         End If
@@ -341,17 +341,17 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' Same pattern for employees: a positive id fills both boxes and is stored in asbx, and there
+    ''' Same pattern for employees: a positive id fills both boxes and is stored in i선택사원코드, and there
     ''' is no repeat flag.
     ''' </summary>
     Private Sub bt사원_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt사원.Click
         Dim result() As String
-        asbx = 0
+        i선택사원코드 = 0
         result = CType(S_EDIT(0, CType(tb사원시작범위.Text, System.String), False, False), String())
         If CType(result(0), Double) > 0 Then
             tb사원시작범위.Text = result(1)
             tb사원끝범위.Text = result(1)
-            asbx = CType(result(0), Integer)
+            i선택사원코드 = CType(result(0), Integer)
         End If
     End Sub
 
@@ -363,16 +363,16 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     End Sub
     ''' <summary>
     ''' Same pattern for items, with asce playing the role that ascd plays for customers, and the id
-    ''' kept in asby.
+    ''' kept in i선택품목코드.
     ''' </summary>
     Private Sub bt품명_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt품명.Click
-        asby = 0
+        i선택품목코드 = 0
         Dim result() As String
         result = CType(ITEMEDIT(0, tb품목시작범위.Text, "", False, asce, False, False, 0, ""), System.String())
         asce = True
 
         If CType(result(0), Double) > 0 Then
-            asby = CType(result(0), Integer)
+            i선택품목코드 = CType(result(0), Integer)
             tb품목시작범위.Text = result(1)
             tb품목끝범위.Text = result(1)
         End If

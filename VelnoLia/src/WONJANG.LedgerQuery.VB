@@ -14,35 +14,35 @@ Partial Public Class WONJANG
         Dim sql원장 As String
         Dim sql거래처, sql내역 As String
         Dim i As Integer
-        ascx = New DataTable
-        ascz = New DataTable
-        ascy = New DataTable
-        asco = False
-        ascp = False
-        ascq = False
+        dt거래처 = New DataTable
+        dt사원 = New DataTable
+        dt품목 = New DataTable
+        is거래처전체 = False
+        is사원전체 = False
+        is품목전체 = False
         asdc = False
         asdd = False
-        asct = "" : ascu = "" : ascv = ""
+        s거래처범위 = "" : s사원범위 = "" : s품목범위 = ""
         If tb거래처시작범위.Text = "" And tb거래처끝범위.Text = "" Then
-            asco = True
+            is거래처전체 = True
         End If
         If tb사원시작범위.Text = "" And tb사원끝범위.Text = "" Then
-            ascp = True
+            is사원전체 = True
         End If
         If tb품목시작범위.Text = "" And tb품목끝범위.Text = "" Then
-            ascq = True
+            is품목전체 = True
         End If
 
-        sql거래처 = "K.인터넷발신처 = " & asbw & " AND K.인터넷수신처 = " & asbw
+        sql거래처 = "K.인터넷발신처 = " & i선택거래처코드 & " AND K.인터넷수신처 = " & i선택거래처코드
         If config.cfgFWORK = 8 Then
             If ck발신처검색.Checked And ck수신처검색.Checked Then
-                sql거래처 = "K.인터넷발신처 = " & asbw & " OR K.인터넷수신처 = " & asbw & " OR K.거래처 = " & asbw
+                sql거래처 = "K.인터넷발신처 = " & i선택거래처코드 & " OR K.인터넷수신처 = " & i선택거래처코드 & " OR K.거래처 = " & i선택거래처코드
             ElseIf ck수신처검색.Checked Then
-                sql거래처 = "K.인터넷수신처 = " & asbw & " AND K.인터넷발신처 <> " & asbw & " OR K.거래처 = " & asbw
+                sql거래처 = "K.인터넷수신처 = " & i선택거래처코드 & " AND K.인터넷발신처 <> " & i선택거래처코드 & " OR K.거래처 = " & i선택거래처코드
             ElseIf ck발신처검색.Checked Then
-                sql거래처 = "K.인터넷발신처 = " & asbw & " AND K.인터넷수신처 <> " & asbw
+                sql거래처 = "K.인터넷발신처 = " & i선택거래처코드 & " AND K.인터넷수신처 <> " & i선택거래처코드
             Else
-                sql거래처 = "(K.거래처 = " & asbw & " OR K.인터넷발신처 = " & asbw & ")"
+                sql거래처 = "(K.거래처 = " & i선택거래처코드 & " OR K.인터넷발신처 = " & i선택거래처코드 & ")"
             End If
         End If
         '사원 동시입력에서 키는 거래처다 (사원코드 아님다)
@@ -50,22 +50,22 @@ Partial Public Class WONJANG
         '즉, 검색하는 데이터가 Insert 와 같고, 반영하는 대상이 미수잔액에 더해진다
         ascs = ""
         '조건 거래처 사원 품목
-        If asco And ascp And ascq Then '기본
+        If is거래처전체 And is사원전체 And is품목전체 Then '기본
             ascs = ""
-        ElseIf asbw > 0 And ascp And ascq Then '거래처 조건
+        ElseIf i선택거래처코드 > 0 And is사원전체 And is품목전체 Then '거래처 조건
             ascs = " AND ( " & sql거래처 & ")"
-        ElseIf asbx > 0 And asco And ascq Then '사원조건
-            ascs = " AND K.사원 = " & asbx
-        ElseIf asby > 0 And asco And ascp Then '품목조건
-            ascs = " AND F.품목 = " & asby
-        ElseIf asbw > 0 And asbx > 0 And asby > 0 Then
-            ascs = " AND ( " & sql거래처 & ") AND K.사원 = " & asbx & " AND F.품목 = " & asby & " "
-        ElseIf asbw > 0 And asbx > 0 And ascq Then
-            ascs = " AND ( " & sql거래처 & ") AND K.사원 = " & asbx & " "
-        ElseIf asbw > 0 And asby > 0 And ascp Then
-            ascs = " AND ( " & sql거래처 & ") AND F.품목 = " & asby & " "
-        ElseIf asbx > 0 And asby > 0 And asco Then
-            ascs = " AND K.사원 = " & asbx & " AND F.품목 = " & asby & " "
+        ElseIf i선택사원코드 > 0 And is거래처전체 And is품목전체 Then '사원조건
+            ascs = " AND K.사원 = " & i선택사원코드
+        ElseIf i선택품목코드 > 0 And is거래처전체 And is사원전체 Then '품목조건
+            ascs = " AND F.품목 = " & i선택품목코드
+        ElseIf i선택거래처코드 > 0 And i선택사원코드 > 0 And i선택품목코드 > 0 Then
+            ascs = " AND ( " & sql거래처 & ") AND K.사원 = " & i선택사원코드 & " AND F.품목 = " & i선택품목코드 & " "
+        ElseIf i선택거래처코드 > 0 And i선택사원코드 > 0 And is품목전체 Then
+            ascs = " AND ( " & sql거래처 & ") AND K.사원 = " & i선택사원코드 & " "
+        ElseIf i선택거래처코드 > 0 And i선택품목코드 > 0 And is사원전체 Then
+            ascs = " AND ( " & sql거래처 & ") AND F.품목 = " & i선택품목코드 & " "
+        ElseIf i선택사원코드 > 0 And i선택품목코드 > 0 And is거래처전체 Then
+            ascs = " AND K.사원 = " & i선택사원코드 & " AND F.품목 = " & i선택품목코드 & " "
         End If
 
         asde = New OleDbConnection(config.ConnStr)
@@ -488,7 +488,7 @@ Partial Public Class WONJANG
             d행수량 = row.Item("수량")
             d행단가 = row.Item("단가")
             arwi = row.Item("금액")
-            arwc = row.Item("거래처C")
+            i거래처C = row.Item("거래처C")
             row = Nothing
 
             tf = True
@@ -526,19 +526,19 @@ Partial Public Class WONJANG
             End If
 
             If tf Then
-                If i거래처A = 0 And i거래처B = 0 AndAlso asco = False Then
+                If i거래처A = 0 And i거래처B = 0 AndAlso is거래처전체 = False Then
                     tf = False
                 End If
             End If
 
             If tf Then
-                If i품목 = 0 AndAlso ascq = False Then
+                If i품목 = 0 AndAlso is품목전체 = False Then
                     tf = False
                 End If
             End If
 
             If tf Then
-                If i사원 = 0 AndAlso ascp = False Then
+                If i사원 = 0 AndAlso is사원전체 = False Then
                     tf = False
                 End If
             End If
@@ -631,26 +631,26 @@ Partial Public Class WONJANG
             If tf AndAlso (i거래처A > 0 Or i거래처B > 0) Then
                 If i계정 = 99 Then
                 ElseIf i계정 = 98 Then
-                    idxF거래처 = ascx.DefaultView.Find(i거래처A)
+                    idxF거래처 = dt거래처.DefaultView.Find(i거래처A)
                 Else
-                    idxF거래처 = ascx.DefaultView.Find(i거래처A)
-                    idxA거래처 = ascx.DefaultView.Find(i거래처B)
-                    idxB거래처코드 = ascx.DefaultView.Find(arwc)
+                    idxF거래처 = dt거래처.DefaultView.Find(i거래처A)
+                    idxA거래처 = dt거래처.DefaultView.Find(i거래처B)
+                    idxB거래처코드 = dt거래처.DefaultView.Find(i거래처C)
                 End If
-                If asco = False AndAlso idxF거래처 = -1 AndAlso idxA거래처 = -1 AndAlso idxB거래처코드 = -1 Then
+                If is거래처전체 = False AndAlso idxF거래처 = -1 AndAlso idxA거래처 = -1 AndAlso idxB거래처코드 = -1 Then
                     tf = False
                 End If
             End If
 
             If tf AndAlso i사원 > 0 Then
-                idxF사원 = ascz.DefaultView.Find(i사원) '<<PBM 2010 09 06>>
-                If ascp = False AndAlso idxF사원 = -1 Then
+                idxF사원 = dt사원.DefaultView.Find(i사원) '<<PBM 2010 09 06>>
+                If is사원전체 = False AndAlso idxF사원 = -1 Then
                     tf = False
                 End If
             End If
 
             If tf AndAlso i품목 > 0 Then
-                idxF품목 = ascy.DefaultView.Find(i품목)
+                idxF품목 = dt품목.DefaultView.Find(i품목)
                 If idxF품목 > -1 Then
                     Dim rofm As DataRowView
                     rofm = asda.Item(ir)
@@ -669,9 +669,9 @@ Partial Public Class WONJANG
                     rofm = Nothing
                 End If
                 If i계정 = 98 Or i계정 = 99 Then
-                    idxS품목 = ascy.DefaultView.Find(i거래처B)
-                    If ascq = False AndAlso idxF품목 = -1 AndAlso idxS품목 = -1 Then tf = False
-                ElseIf ascq = False AndAlso idxF품목 = -1 Then
+                    idxS품목 = dt품목.DefaultView.Find(i거래처B)
+                    If is품목전체 = False AndAlso idxF품목 = -1 AndAlso idxS품목 = -1 Then tf = False
+                ElseIf is품목전체 = False AndAlso idxF품목 = -1 Then
                     tf = False
                 End If
             End If
@@ -713,7 +713,7 @@ Partial Public Class WONJANG
                     arxb.Add(ro.Item("거래처"))
                     arxm.Add(ro.Item("거래처구분"))
                     arxn.Add(ro.Item("재고구분"))
-                    arxo.Add(NullToStr(ascy.DefaultView.Item(idxF품목).Item("약칭")))
+                    arxo.Add(NullToStr(dt품목.DefaultView.Item(idxF품목).Item("약칭")))
                     arxp.Add(ro.Item("건강1"))
                     arxq.Add(ro.Item("건강2"))
                     arxr.Add(NullToStr(ro.Item("사업자번호")))
@@ -969,11 +969,11 @@ Partial Public Class WONJANG
         frm출력.c환경폰트디폴트 = "9"
 
         frm출력.is복수공급자로표시 = True
-        If ck개별거래처.Checked And asbw > 0 Then
-            frm출력.p이메일거래처 = asbw
-            frm출력.p상호 = CStr(DBUtil.GuraeRead("상호", asbw, False, False))
-            frm출력.p휴대폰 = CStr(DBUtil.GuraeRead("휴대폰", asbw, False, False))
-            frm출력.c팩스번호 = CStr(DBUtil.GuraeRead("팩스번호", asbw, False, False))
+        If ck개별거래처.Checked And i선택거래처코드 > 0 Then
+            frm출력.p이메일거래처 = i선택거래처코드
+            frm출력.p상호 = CStr(DBUtil.GuraeRead("상호", i선택거래처코드, False, False))
+            frm출력.p휴대폰 = CStr(DBUtil.GuraeRead("휴대폰", i선택거래처코드, False, False))
+            frm출력.c팩스번호 = CStr(DBUtil.GuraeRead("팩스번호", i선택거래처코드, False, False))
         End If
 
         Dim str지점 As String = ""
@@ -986,7 +986,7 @@ Partial Public Class WONJANG
             frm출력.SubTitle = New String() {
                 YEAR4(asak) & " ~ " & YEAR4(asal),
                 str지점 & " " & StrIF(asay = 7 Or asay = 8 Or asay = -4, " " & StrIF(rd관리비선택.Checked, BISTR(asah, 1, 0, ""), " "), "") & " " & asar,
-                asct & " ~ " & ascu & " " & ascv}
+                s거래처범위 & " ~ " & s사원범위 & " " & s품목범위}
         Else
             frm출력.SubTitle = New String() {p외부제목SubTitle}
         End If
@@ -1003,9 +1003,9 @@ Partial Public Class WONJANG
             '버그 WHERE ( F.거래처 IN ( 1, 2, 3 ) ) AND ( F.거래처 IN ( 1, 9, 5 ) ) 으로 인해
             '같은 거래처로 조회됨다 이 스크립트 조건의 유일한 거래처지정임다
             asdf = New OleDbDataAdapter("SELECT 코드, 지점 FROM 거래처", asde)
-            ascx = New DataTable
-            asdf.Fill(ascx)
-            ascx.DefaultView.Sort = "코드"
+            dt거래처 = New DataTable
+            asdf.Fill(dt거래처)
+            dt거래처.DefaultView.Sort = "코드"
         End If
         Dim lgr As New ArrayList
         asbv = "필살"

@@ -56,17 +56,17 @@ Partial Public Class WONJANG
             i거래처A = drv("SMTB")
             i거래처B = drv("BMTB")
             i사원 = drv("ROG")
-            n소속 = ascy.DefaultView.Find(nACC)
+            n소속 = dt품목.DefaultView.Find(nACC)
             lb출력 = True
             ' When a fixed employee is configured and util.cfg숫자 returns 0, rows whose ROG differs
             ' from that employee are dropped.
             If lb출력 AndAlso config.x사원고정 > 0 AndAlso util.cfg숫자("", "", "") = 0 _
             AndAlso i사원 <> config.x사원고정 Then lb출력 = False
-            ' Rows with neither SMTB nor BMTB are dropped unless asco is set; later, nACC of 0
-            ' needs ascq and ROG of 0 needs ascp.
-            If lb출력 AndAlso i거래처A = 0 And i거래처B = 0 AndAlso Not asco Then lb출력 = False
-            If lb출력 AndAlso nACC = 0 AndAlso Not ascq Then lb출력 = False
-            If lb출력 AndAlso i사원 = 0 AndAlso Not ascp Then lb출력 = False
+            ' Rows with neither SMTB nor BMTB are dropped unless is거래처전체 is set; later, nACC of 0
+            ' needs is품목전체 and ROG of 0 needs is사원전체.
+            If lb출력 AndAlso i거래처A = 0 And i거래처B = 0 AndAlso Not is거래처전체 Then lb출력 = False
+            If lb출력 AndAlso nACC = 0 AndAlso Not is품목전체 Then lb출력 = False
+            If lb출력 AndAlso i사원 = 0 AndAlso Not is사원전체 Then lb출력 = False
             ' All lookup results start at -1, meaning not found, before the optional Find calls
             ' below.
             n수신 = -1 : n소속 = -1 : n발신 = -1 : n예산 = -1 : n로트 = -1
@@ -75,25 +75,25 @@ Partial Public Class WONJANG
                 ' up three keys.
                 If i계정 <> 99 Then
                     If i계정 = 98 Then
-                        n수신 = ascx.DefaultView.Find(i거래처A)
+                        n수신 = dt거래처.DefaultView.Find(i거래처A)
                     Else
-                        n수신 = ascx.DefaultView.Find(i거래처A)
-                        n발신 = ascx.DefaultView.Find(i거래처B)
-                        n예산 = ascx.DefaultView.Find(arwc)
+                        n수신 = dt거래처.DefaultView.Find(i거래처A)
+                        n발신 = dt거래처.DefaultView.Find(i거래처B)
+                        n예산 = dt거래처.DefaultView.Find(i거래처C)
                     End If
                 End If
-                ' With asco off, the row survives only if at least one lookup hit, so with i계정 of
+                ' With is거래처전체 off, the row survives only if at least one lookup hit, so with i계정 of
                 ' 99 every such row is dropped.
-                If Not asco AndAlso n수신 = -1 AndAlso n발신 = -1 AndAlso n예산 = -1 Then lb출력 = False
+                If Not is거래처전체 AndAlso n수신 = -1 AndAlso n발신 = -1 AndAlso n예산 = -1 Then lb출력 = False
             End If
             If lb출력 AndAlso i사원 > 0 Then
-                n로트 = ascz.DefaultView.Find(i사원)
-                ' A ROG missing from ascz drops the row unless ascp is set.
-                If Not ascp AndAlso n로트 = -1 Then lb출력 = False
+                n로트 = dt사원.DefaultView.Find(i사원)
+                ' A ROG missing from dt사원 drops the row unless is사원전체 is set.
+                If Not is사원전체 AndAlso n로트 = -1 Then lb출력 = False
             End If
             If lb출력 AndAlso nACC > 0 Then
-                n소속 = ascy.DefaultView.Find(nACC)
-                ' Only when the account is found in ascy is PART_FOUND consulted; a missing
+                n소속 = dt품목.DefaultView.Find(nACC)
+                ' Only when the account is found in dt품목 is PART_FOUND consulted; a missing
                 ' account keeps the row.
                 If n소속 > -1 Then
                     n원장 = drv("REC")
@@ -128,7 +128,7 @@ Partial Public Class WONJANG
                 sBANK = drv("BANK").ToString.Trim
                 ' A blank bank field becomes "-".
                 sBANK = util.StrIF(sBANK.Length = 0, "-", sBANK)
-                목록.Add(If(n소속 > -1, util.NullToStr(ascy.DefaultView(n소속)("ONO")), "") & ". " & drv("NOC") & " " & s구분 & " " & drv("SANO") & " " & util.TRA(drv("BUSI"), config.xxPICEA, "", -1, -1).Trim & sBANK & drv("DAM") & " " & sNAM & "")
+                목록.Add(If(n소속 > -1, util.NullToStr(dt품목.DefaultView(n소속)("ONO")), "") & ". " & drv("NOC") & " " & s구분 & " " & drv("SANO") & " " & util.TRA(drv("BUSI"), config.xxPICEA, "", -1, -1).Trim & sBANK & drv("DAM") & " " & sNAM & "")
             End If
             drv = Nothing
         Next
@@ -156,7 +156,7 @@ Partial Public Class WONJANG
         frm출력.c환경폰트디폴트 = "9,10,10,9,9,10,7,10,7,10,10,10,10,"
         frm출력.SubTitle = New String(1) {}
         frm출력.SubTitle(0) = (util.YEAR4(asak) & " ~ " & util.YEAR4(asal))
-        frm출력.SubTitle(1) = ascu
+        frm출력.SubTitle(1) = s사원범위
         frm출력.fpS.RowCount = 0
 
         Dim s계정 As String = ""

@@ -18,7 +18,7 @@ Partial Public Class WONJANG
 	''' become amount columns, placed between three leading columns and eight trailing ones, and the
 	''' distinct date keys become day blocks. Each day gets two header rows, one row per entry key
 	''' with a row total, a blank row and a row of subtotals for each column; repeated cells down
-	''' one column are then merged. The views ascx, ascy and ascz and the flags asco, ascp and ascq
+	''' one column are then merged. The views dt거래처, dt품목 and dt사원 and the flags is거래처전체, is사원전체 and is품목전체
 	''' must be set before the call, and form fields such as s전표 and d행수량 are overwritten along the
 	''' way.
 	''' </summary>
@@ -125,7 +125,7 @@ Partial Public Class WONJANG
 				i거래처B = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624486)))
 				i사원 = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624502)))
 				
-				ascb25 = ascy.DefaultView.Find(asgjpart)
+				ascb25 = dt품목.DefaultView.Find(asgjpart)
 				
 				adfk = True
 				
@@ -143,10 +143,10 @@ Partial Public Class WONJANG
 				
 				
 				If adfk = True Then
-					' Rows with both i거래처A and i거래처B zero are kept only when asco is True; in the
-					' same way, rows with part 0 need ascq and rows with i사원 0 need ascp.
+					' Rows with both i거래처A and i거래처B zero are kept only when is거래처전체 is True; in the
+					' same way, rows with part 0 need is품목전체 and rows with i사원 0 need is사원전체.
 					If i거래처A = 0 And i거래처B = 0 Then
-						If asco = False Then
+						If is거래처전체 = False Then
 							adfk = False
 						End If
 					End If
@@ -154,7 +154,7 @@ Partial Public Class WONJANG
 				
 				If adfk = True Then
 					If asgjpart = 0 Then
-						If ascq = False Then
+						If is품목전체 = False Then
 							adfk = False
 						End If
 					End If
@@ -162,7 +162,7 @@ Partial Public Class WONJANG
 				
 				If adfk = True Then
 					If i사원 = 0 Then
-						If ascp = False Then
+						If is사원전체 = False Then
 							adfk = False
 						End If
 					End If
@@ -180,22 +180,22 @@ Partial Public Class WONJANG
 				If adfk = True Then
 					If i거래처A > 0 Or i거래처B > 0 Then
 						
-						' When i계정 is 99 no lookup is done, so with asco False such a row is
-						' dropped by the next check; arwc is not assigned in this method and keeps
+						' When i계정 is 99 no lookup is done, so with is거래처전체 False such a row is
+						' dropped by the next check; i거래처C is not assigned in this method and keeps
 						' its earlier value.
 						If i계정 <> 99 Then
 							If i계정 = 98 Then
-								asgjmok1idx = ascx.DefaultView.Find(i거래처A)
+								asgjmok1idx = dt거래처.DefaultView.Find(i거래처A)
 							Else
-								asgjmok1idx = ascx.DefaultView.Find(i거래처A)
-								asgjmok2idx = ascx.DefaultView.Find(i거래처B)
-								asgjP2 = ascx.DefaultView.Find(arwc)
+								asgjmok1idx = dt거래처.DefaultView.Find(i거래처A)
+								asgjmok2idx = dt거래처.DefaultView.Find(i거래처B)
+								asgjP2 = dt거래처.DefaultView.Find(i거래처C)
 							End If
 						End If
 						
-						' With asco False, a row survives only if at least one of the looked-up
-						' codes exists in ascx's view.
-						If asco = False Then
+						' With is거래처전체 False, a row survives only if at least one of the looked-up
+						' codes exists in dt거래처's view.
+						If is거래처전체 = False Then
 							If asgjmok1idx = -1 Then
 								If asgjmok2idx = -1 Then
 									If asgjP2 = -1 Then
@@ -209,9 +209,9 @@ Partial Public Class WONJANG
 				
 				If adfk = True Then
 					If i사원 > 0 Then
-						' A positive i사원 must exist in ascz's view unless ascp is True.
-						asgjp4 = ascz.DefaultView.Find(i사원)
-						If ascp = False Then
+						' A positive i사원 must exist in dt사원's view unless is사원전체 is True.
+						asgjp4 = dt사원.DefaultView.Find(i사원)
+						If is사원전체 = False Then
 							If asgjp4 = -1 Then
 								adfk = False
 							End If
@@ -221,9 +221,9 @@ Partial Public Class WONJANG
 				
 				If adfk = True Then
 					If asgjpart > 0 Then
-						' A part found in ascy's view is also checked by MainUt.PART_FOUND against
-						' another column of the row; a part that is not found in ascy is kept.
-						ascb25 = ascy.DefaultView.Find(asgjpart)
+						' A part found in dt품목's view is also checked by MainUt.PART_FOUND against
+						' another column of the row; a part that is not found in dt품목 is kept.
+						ascb25 = dt품목.DefaultView.Find(asgjpart)
 						If ascb25 > -1 Then
 							asgjctmp = CInt(.Item(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624536)))
 							If MainUt.PART_FOUND(asgjpart, asgjctmp) = False Then
@@ -435,7 +435,7 @@ Partial Public Class WONJANG
 		frm출력.Title = frm출력.Text
 		frm출력.c환경폰트디폴트 = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625620)
 		
-		frm출력.SubTitle = {util.YEAR4(asak) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625726) & util.YEAR4(asal), ascu}
+		frm출력.SubTitle = {util.YEAR4(asak) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625726) & util.YEAR4(asal), s사원범위}
 		' The grid is emptied here, and every row below is appended by raising RowCount.
 		frm출력.fpS.RowCount = 0
 		frm출력.is헤더 = False

@@ -131,7 +131,7 @@ Partial Public Class WONJANG
             i거래처B = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622468))
             i사원 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622484))
 
-            i진료내 = ascy.DefaultView.Find(i진료)
+            i진료내 = dt품목.DefaultView.Find(i진료)
 
             ' bOK starts True and each check below can only clear it. The AndAlso guards skip the
             ' remaining lookups once a row is rejected.
@@ -144,22 +144,22 @@ Partial Public Class WONJANG
                 End If
             End If
 
-            ' A row with both i거래처A and i거래처B zero is kept only while asco is True.
+            ' A row with both i거래처A and i거래처B zero is kept only while is거래처전체 is True.
             If bOK AndAlso (i거래처A = 0 And i거래처B = 0) Then
-                If asco = False Then bOK = False
+                If is거래처전체 = False Then bOK = False
             End If
 
-            ' A row with i진료 zero is kept only while ascq is True, but the print block below needs
+            ' A row with i진료 zero is kept only while is품목전체 is True, but the print block below needs
             ' i진료 > 0, so such a row is never printed.
             If bOK AndAlso i진료 = 0 Then
-                If ascq = False Then bOK = False
+                If is품목전체 = False Then bOK = False
             End If
 
 
             '사용증 체크
             If bOK AndAlso i사원 = 0 Then
-                ' A row with i사원 zero is kept only while ascp is True.
-                If ascp = False Then bOK = False
+                ' A row with i사원 zero is kept only while is사원전체 is True.
+                If is사원전체 = False Then bOK = False
             End If
 
 
@@ -173,32 +173,32 @@ Partial Public Class WONJANG
             i사용증외 = -1
 
             ' When i계정 is 99, no lookup runs and all indexes stay -1. When it is 98, only i거래처A is
-            ' looked up. Otherwise i거래처A, i거래처B and the current arwc are all looked up in ascx.
+            ' looked up. Otherwise i거래처A, i거래처B and the current i거래처C are all looked up in dt거래처.
             If bOK AndAlso (i거래처A > 0 Or i거래처B > 0) Then
                 If i계정 <> 99 Then
                     If i계정 = 98 Then
-                        i대행증내 = ascx.DefaultView.Find(i거래처A)
+                        i대행증내 = dt거래처.DefaultView.Find(i거래처A)
                     Else
-                        i대행증내 = ascx.DefaultView.Find(i거래처A)
-                        i병증내 = ascx.DefaultView.Find(i거래처B)
-                        i대행증외 = ascx.DefaultView.Find(arwc)
+                        i대행증내 = dt거래처.DefaultView.Find(i거래처A)
+                        i병증내 = dt거래처.DefaultView.Find(i거래처B)
+                        i대행증외 = dt거래처.DefaultView.Find(i거래처C)
                     End If
                 End If
-                ' With asco False, a row whose keys match nothing in ascx is dropped, and this
+                ' With is거래처전체 False, a row whose keys match nothing in dt거래처 is dropped, and this
                 ' always happens when i계정 is 99.
-                If asco = False AndAlso i대행증내 = -1 AndAlso i병증내 = -1 AndAlso i대행증외 = -1 Then bOK = False
+                If is거래처전체 = False AndAlso i대행증내 = -1 AndAlso i병증내 = -1 AndAlso i대행증외 = -1 Then bOK = False
             End If
 
-            ' A positive i사원 must be found in ascz unless ascp is True.
+            ' A positive i사원 must be found in dt사원 unless is사원전체 is True.
             If bOK AndAlso i사원 > 0 Then
-                i사용증내 = ascz.DefaultView.Find(i사원)
-                If ascp = False AndAlso i사용증내 = -1 Then bOK = False
+                i사용증내 = dt사원.DefaultView.Find(i사원)
+                If is사원전체 = False AndAlso i사용증내 = -1 Then bOK = False
             End If
 
-            ' The row's category is checked with MainUt.PART_FOUND only when i진료 is found in ascy.
-            ' An i진료 missing from ascy does not reject the row.
+            ' The row's category is checked with MainUt.PART_FOUND only when i진료 is found in dt품목.
+            ' An i진료 missing from dt품목 does not reject the row.
             If bOK AndAlso i진료 > 0 Then
-                i진료내 = ascy.DefaultView.Find(i진료)
+                i진료내 = dt품목.DefaultView.Find(i진료)
                 If i진료내 > -1 Then
                     i분류 = ascw.DefaultView.Item(r)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3622518))
                     If MainUt.PART_FOUND(i진료, i분류) = False Then
@@ -484,8 +484,8 @@ Partial Public Class WONJANG
 
 
             .c환경폰트디폴트 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624054)
-            ' The subtitle pairs the years of asak and asal with ascu.
-            .SubTitle = New String() {util.YEAR4(asak) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624160) & util.YEAR4(asal), ascu}
+            ' The subtitle pairs the years of asak and asal with s사원범위.
+            .SubTitle = New String() {util.YEAR4(asak) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624160) & util.YEAR4(asal), s사원범위}
 
             ' fpS is emptied before the department sheets are cloned from it.
             .fpS.RowCount = 0

@@ -48,9 +48,9 @@ Partial Public Class WONJANG
 	Dim asam As Integer
 	Dim asan As Integer
 
-	Dim asbw As Integer
-	Dim asbx As Integer
-	Dim asby As Integer
+	Dim i선택거래처코드 As Integer
+	Dim i선택사원코드 As Integer
+	Dim i선택품목코드 As Integer
 
 	Dim ascg As C지점고정
 	Dim frm출력 As frmPRINT
@@ -94,17 +94,17 @@ Partial Public Class WONJANG
 
 	End Sub
 
-	Dim asco As Boolean
-	Dim ascp As Boolean
-	Dim ascq As Boolean
+	Dim is거래처전체 As Boolean
+	Dim is사원전체 As Boolean
+	Dim is품목전체 As Boolean
 
-	Dim asct As String        '---거래처 정렬명 문자열
-	Dim ascu As String    '---사원 정렬명 문자열
-	Dim ascv As String    '---품목 정렬명 문자열
+	Dim s거래처범위 As String        '---거래처 정렬명 문자열
+	Dim s사원범위 As String    '---사원 정렬명 문자열
+	Dim s품목범위 As String    '---품목 정렬명 문자열
 
-	Dim ascx As System.Data.DataTable
-	Dim ascy As System.Data.DataTable
-	Dim ascz As System.Data.DataTable
+	Dim dt거래처 As System.Data.DataTable
+	Dim dt품목 As System.Data.DataTable
+	Dim dt사원 As System.Data.DataTable
 
 	Dim asde As OleDbConnection
 	Dim asdf As OleDbDataAdapter
@@ -127,22 +127,22 @@ Partial Public Class WONJANG
 			If a거래처문자 = "all" Then a거래처문자 = "거래처"
 			a거래처범위조건문 = a마스터정보(2)
 
-			asct = P정렬범위(a거래처범위조건문, tb거래처시작범위.Text, tb거래처끝범위.Text, False, False)
+			s거래처범위 = P정렬범위(a거래처범위조건문, tb거래처시작범위.Text, tb거래처끝범위.Text, False, False)
 
-			If asco Then
+			If is거래처전체 Then
 				a거래처쿼리문 = ""
-			ElseIf ck개별거래처.Checked And asbw > 0 Then
-				a거래처쿼리문 = "" + CStr(asbw)
+			ElseIf ck개별거래처.Checked And i선택거래처코드 > 0 Then
+				a거래처쿼리문 = "" + CStr(i선택거래처코드)
 			Else
 				a거래처쿼리문 = "" + a거래처정렬코드
 			End If
 
 			asdf = New OleDbDataAdapter(a거래처쿼리문, asde)
-			asdf.Fill(ascx)
+			asdf.Fill(dt거래처)
 
-			ascx.DefaultView.Sort = "tcode"
+			dt거래처.DefaultView.Sort = "tcode"
 
-			If asco = False And ascx.Rows.Count = 0 Then
+			If is거래처전체 = False And dt거래처.Rows.Count = 0 Then
 				asde.Close()
 
 				F작업중설정(False)
@@ -158,23 +158,23 @@ Partial Public Class WONJANG
 			a사원문자 = a마스터정보(1)
 			a사원범위조건문 = a마스터정보(2)
 
-			ascu = P정렬범위(a사원범위조건문, tb사원시작범위.Text, tb사원끝범위.Text, False, False)
+			s사원범위 = P정렬범위(a사원범위조건문, tb사원시작범위.Text, tb사원끝범위.Text, False, False)
 
-			If ascp Then
+			If is사원전체 Then
 				a사원쿼리문 = ""
-			ElseIf ck개별사원.Checked And asbx > 0 Then
-				a사원쿼리문 = "" + CStr(asbx)
+			ElseIf ck개별사원.Checked And i선택사원코드 > 0 Then
+				a사원쿼리문 = "" + CStr(i선택사원코드)
 			Else
 				a사원쿼리문 = "" + a사원정렬코드
 			End If
 
 			asdf = New OleDbDataAdapter(a사원쿼리문, asde)
-			asdf.Fill(ascz)
+			asdf.Fill(dt사원)
 		End If
 
-		ascz.DefaultView.Sort = "tcode"
+		dt사원.DefaultView.Sort = "tcode"
 
-		If ascp = False And ascz.Rows.Count = 0 Then
+		If is사원전체 = False And dt사원.Rows.Count = 0 Then
 			asde.Close()
 
 			F작업중설정(False)
@@ -191,33 +191,33 @@ Partial Public Class WONJANG
 		a품목문자 = a마스터정보(2)
 		a품목범위조건문 = a마스터정보(3)
 
-		ascv = P정렬범위(a품목범위조건문, tb품목시작범위.Text, tb품목끝범위.Text, False, True)
+		s품목범위 = P정렬범위(a품목범위조건문, tb품목시작범위.Text, tb품목끝범위.Text, False, True)
 
 
 		If cb품목정렬.SelectedIndex + 1 = 13 Then  '이력제정렬일경우
-			If ascq Then
+			If is품목전체 Then
 				a품목쿼리문 = "" + a품목코드
-			ElseIf ck개별품목.Checked And asby > 0 Then
-				a품목쿼리문 = "" + a품목코드 + "" + CStr(asby)
+			ElseIf ck개별품목.Checked And i선택품목코드 > 0 Then
+				a품목쿼리문 = "" + a품목코드 + "" + CStr(i선택품목코드)
 			Else
 				a품목쿼리문 = "" + a품목코드 + "" + a품목정렬코드
 			End If
 		Else
-			If ascq Then
+			If is품목전체 Then
 				a품목쿼리문 = ""
-			ElseIf ck개별품목.Checked And asby > 0 Then
-				a품목쿼리문 = "" + CStr(asby)
+			ElseIf ck개별품목.Checked And i선택품목코드 > 0 Then
+				a품목쿼리문 = "" + CStr(i선택품목코드)
 			Else
 				a품목쿼리문 = "" + a품목정렬코드
 			End If
 		End If
 
 		asdf = New OleDbDataAdapter(a품목쿼리문, asde)
-		asdf.Fill(ascy)
+		asdf.Fill(dt품목)
 
-		ascy.DefaultView.Sort = "tcode"
+		dt품목.DefaultView.Sort = "tcode"
 
-		If ascy.Rows.Count = 0 Then
+		If dt품목.Rows.Count = 0 Then
 			asde.Close()
 
 			F작업중설정(False)

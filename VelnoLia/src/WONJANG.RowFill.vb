@@ -367,9 +367,9 @@ Partial Public Class WONJANG
                     ' Sort key and returns -1 when nothing matches, which leaves the cell
                     ' unchanged. The found position is kept in the form field ascb.
                     If arxg(index) > 0 Then
-                        ascb = ascx.DefaultView.Find(arxg(index))
+                        ascb = dt거래처.DefaultView.Find(arxg(index))
                         If ascb > -1 Then
-                            frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.NullToStr(ascx.DefaultView(ascb)(""))
+                            frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.NullToStr(dt거래처.DefaultView(ascb)(""))
                         End If
                     End If
                 Case ""

@@ -44,7 +44,7 @@ Partial Public Class WONJANG
             i거래처B = row("regPART")
             i사원 = row("proECod")
 
-            入 = ascy.DefaultView.Find(ECod)
+            入 = dt품목.DefaultView.Find(ECod)
             ' bPf05 starts true, and each following check can only turn it false. A row is kept
             ' only if it survives every gate.
             bPf05 = True
@@ -53,45 +53,45 @@ Partial Public Class WONJANG
             If bPf05 AndAlso config.x사원고정 > 0 AndAlso util.cfg숫자("pf05", "0", "") = 0 Then
                 If i사원 <> config.x사원고정 Then bPf05 = False
             End If
-            ' Rows with neither proPART nor regPART pass only when asco is set. Rows missing ECod
-            ' need ascq, and rows missing proECod need ascp.
-            If bPf05 AndAlso (i거래처A = 0 And i거래처B = 0) AndAlso Not asco Then
+            ' Rows with neither proPART nor regPART pass only when is거래처전체 is set. Rows missing ECod
+            ' need is품목전체, and rows missing proECod need is사원전체.
+            If bPf05 AndAlso (i거래처A = 0 And i거래처B = 0) AndAlso Not is거래처전체 Then
                 bPf05 = False
             End If
-            If bPf05 AndAlso ECod = 0 AndAlso Not ascq Then '입고처가 누락된 것
+            If bPf05 AndAlso ECod = 0 AndAlso Not is품목전체 Then '입고처가 누락된 것
                 bPf05 = False
             End If
-            If bPf05 AndAlso i사원 = 0 AndAlso Not ascp Then
+            If bPf05 AndAlso i사원 = 0 AndAlso Not is사원전체 Then
                 bPf05 = False
             End If
             ' Every lookup index is reset to -1, which is the not-found result of DataView.Find,
             ' so a previous row's hits cannot carry over.
             dr1 = -1 : 入 = -1 : dr2 = -1 : dr3 = -1 : dr = -1
             ' i계정 99 skips all lookups, so the indices stay -1. In that case the row is dropped
-            ' unless asco is set. i계정 98 looks up only proPART.
+            ' unless is거래처전체 is set. i계정 98 looks up only proPART.
             If bPf05 AndAlso (i거래처A > 0 Or i거래처B > 0) Then
                 If i계정 <> 99 Then
                     If i계정 = 98 Then
-                        dr1 = ascx.DefaultView.Find(i거래처A)
+                        dr1 = dt거래처.DefaultView.Find(i거래처A)
                     Else
-                        dr1 = ascx.DefaultView.Find(i거래처A)
-                        dr2 = ascx.DefaultView.Find(i거래처B)
-                        dr3 = ascx.DefaultView.Find(arwc)
+                        dr1 = dt거래처.DefaultView.Find(i거래처A)
+                        dr2 = dt거래처.DefaultView.Find(i거래처B)
+                        dr3 = dt거래처.DefaultView.Find(i거래처C)
                     End If
                 End If
-                If Not asco AndAlso dr1 = -1 AndAlso dr2 = -1 AndAlso dr3 = -1 Then bPf05 = False
+                If Not is거래처전체 AndAlso dr1 = -1 AndAlso dr2 = -1 AndAlso dr3 = -1 Then bPf05 = False
             End If
-            ' A nonzero proECod must exist in ascz unless ascp is set.
+            ' A nonzero proECod must exist in dt사원 unless is사원전체 is set.
             If bPf05 AndAlso i사원 > 0 Then '재단공정
-                dr = ascz.DefaultView.Find(i사원)
-                If Not ascp AndAlso dr = -1 Then '거래처공정 - "원단부위"
+                dr = dt사원.DefaultView.Find(i사원)
+                If Not is사원전체 AndAlso dr = -1 Then '거래처공정 - "원단부위"
                     bPf05 = False
                 End If
             End If
-            ' When ECod is present in ascy, PART_FOUND must accept it together with regECod. An
-            ' ECod absent from ascy leaves the row kept.
+            ' When ECod is present in dt품목, PART_FOUND must accept it together with regECod. An
+            ' ECod absent from dt품목 leaves the row kept.
             If bPf05 AndAlso ECod > 0 Then '입고처 - "입고"
-                入 = ascy.DefaultView.Find(ECod)
+                入 = dt품목.DefaultView.Find(ECod)
                 If 入 > -1 Then
                     입고처 = row("regECod")
                     If Not PART_FOUND(ECod, 입고처) Then  '입고처
@@ -222,7 +222,7 @@ Partial Public Class WONJANG
         End If
         ' fp정의 runs after spFIELD and spEXTEND are filled, so it sees the complete column
         ' definitions.
-        frm출력.fp정의(True, True) : frm출력.Title = frm출력.Text : frm출력.c환경폰트디폴트 = "dD굴,10" : frm출력.SubTitle = {util.YEAR4(asak) & " - " & util.YEAR4(asal), ascu}
+        frm출력.fp정의(True, True) : frm출력.Title = frm출력.Text : frm출력.c환경폰트디폴트 = "dD굴,10" : frm출력.SubTitle = {util.YEAR4(asak) & " - " & util.YEAR4(asal), s사원범위}
         frm출력.fpS.RowCount = 0
         str = ""
         '=============================주거래처(수koku / 목적地)찾기 ================================

@@ -7,14 +7,14 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class WONJANG
 	Inherits System.Windows.Forms.Form
 
-	Dim arwc As Integer
+	Dim i거래처C As Integer
 	''' <summary>
 	''' Set to True once asgl has filled the grid.
 	''' </summary>
 	Dim is출력완료 As Boolean
 
 	''' <summary>
-	''' ascw holds the source rows; ascx, ascy and ascz are searched with DefaultView.Find, which
+	''' ascw holds the source rows; dt거래처, dt품목 and dt사원 are searched with DefaultView.Find, which
 	''' needs each view sorted on the key column being looked up.
 	''' </summary>
 	Dim ascw As DataTable
@@ -57,7 +57,7 @@ Partial Public Class WONJANG
                 i거래처B = dr("SO_MECHUL")
                 i사원 = dr("SO_SANO")
                 '
-                ix = ascy.DefaultView.Find(물건번호)
+                ix = dt품목.DefaultView.Find(물건번호)
                 '
 
                 j = True
@@ -65,13 +65,13 @@ Partial Public Class WONJANG
                 ' other salesperson are dropped.
                 If j AndAlso config.x사원고정 > 0 AndAlso util.cfg숫자("사원고정금지", "SALEDATE", "") = 0 AndAlso i사원 <> config.x사원고정 Then j = False
                 If j AndAlso (i거래처A = 0 And i거래처B = 0) Then
-                    If Not [asco] Then j = False
+                    If Not [is거래처전체] Then j = False
                 End If
                 If j AndAlso 물건번호 = 0 Then
-                    If Not [ascq] Then j = False
+                    If Not [is품목전체] Then j = False
                 End If
                 If j AndAlso i사원 = 0 Then
-                    If Not ascp Then j = False
+                    If Not is사원전체 Then j = False
                 End If
                 '
                 aa1 = -1
@@ -84,32 +84,32 @@ Partial Public Class WONJANG
                 If j AndAlso (i거래처A > 0 Or i거래처B > 0) Then
                     If i계정 <> 99 Then
                         If i계정 = 98 Then ' 거래처
-                            aa1 = ascx.DefaultView.Find(i거래처A)
+                            aa1 = dt거래처.DefaultView.Find(i거래처A)
                         Else
-                            aa1 = ascx.DefaultView.Find(i거래처A)
-                            aa = ascx.DefaultView.Find(i거래처B)
-                            bb = ascx.DefaultView.Find(arwc)
+                            aa1 = dt거래처.DefaultView.Find(i거래처A)
+                            aa = dt거래처.DefaultView.Find(i거래처B)
+                            bb = dt거래처.DefaultView.Find(i거래처C)
                         End If
                     End If
-                    If Not [asco] Then
+                    If Not [is거래처전체] Then
                         If aa1 = -1 AndAlso aa = -1 AndAlso bb = -1 Then j = False
                     End If
                 End If
                 If j AndAlso i사원 > 0 Then
-                    bb2 = ascz.DefaultView.Find(i사원)
-                    If Not ascp Then If bb2 = -1 Then j = False
+                    bb2 = dt사원.DefaultView.Find(i사원)
+                    If Not is사원전체 Then If bb2 = -1 Then j = False
                 End If
-                ' The part check runs only when the product is found in ascy; a product missing
-                ' from ascy keeps the row.
+                ' The part check runs only when the product is found in dt품목; a product missing
+                ' from dt품목 keeps the row.
                 If j AndAlso 물건번호 > 0 Then
-                    ix = ascy.DefaultView.Find(물건번호)
+                    ix = dt품목.DefaultView.Find(물건번호)
                     If ix > -1 Then
                         rowkey = dr("IN_ROWKEY")
                         '
                         If Not MainUt.PART_FOUND(물건번호, rowkey) Then j = False
                     End If
                 End If
-                ' Rows with product number 0 are never listed, even when ascq let them pass the
+                ' Rows with product number 0 are never listed, even when is품목전체 let them pass the
                 ' filter.
                 If j AndAlso 물건번호 > 0 Then
                     ' For the 지외 kind the slip number and date come from the SO_MECHUL fields,
@@ -147,7 +147,7 @@ Partial Public Class WONJANG
             '
             frm출력.Title = frm출력.Text
             frm출력.c환경폰트디폴트 = ""
-            frm출력.SubTitle = New String() {util.YEAR4(asak) & " --> " & util.YEAR4(asal), ascu}
+            frm출력.SubTitle = New String() {util.YEAR4(asak) & " --> " & util.YEAR4(asal), s사원범위}
             frm출력.fpS.RowCount = 0
             s = "" '비교자료
             st = ""
