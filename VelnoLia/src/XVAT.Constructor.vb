@@ -6,12 +6,12 @@ Partial Public Class XVAT
 
     ''' <summary>
     ''' pWork is the invoice side (WORK); pSearch, when given, is searched for once the window
-    ''' is shown (avjx).
+    ''' is shown (s초기검색어).
     ''' </summary>
     Public Sub New(ByVal pWork As Integer, Optional ByVal pSearch As String = "")
         InitializeComponent()
         WORK = pWork
-        avjx = pSearch
+        s초기검색어 = pSearch
     End Sub
 
     ''' <summary>

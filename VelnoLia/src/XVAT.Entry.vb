@@ -88,7 +88,7 @@ Partial Public Class XVAT
             ' branch, which blanks the name fields.
             If CDbl(거래처(0)) > 0 Then
                 avhe = CInt(거래처(0))
-                avhf = 거래처(1)
+                s거래처명 = 거래처(1)
                 tb거래처.Text = 거래처(1)
                 Dim da As OleDbDataAdapter
                 Dim cn As New OleDbConnection(config.ConnStr)
@@ -108,10 +108,10 @@ Partial Public Class XVAT
                 Dim 사업자 As Integer = CInt(util.drVAL(SS(1), True))
 
                 ' With no substitute name, the sheet gets companyname and the label uses the
-                ' picked name avhf; otherwise the substitute name goes into both.
+                ' picked name s거래처명; otherwise the substitute name goes into both.
                 If 사입처.Trim.Length = 0 Then
                     .Cells(3, 20).Text = util.NullToStr(dr("companyname"))
-                    lb거래처코드.Text = avhf & " " & avhe & "; "
+                    lb거래처코드.Text = s거래처명 & " " & avhe & "; "
                 Else
                     .Cells(3, 20).Text = 사입처
                     lb거래처코드.Text = 사입처 & " " & avhe & "; "
@@ -160,7 +160,7 @@ Partial Public Class XVAT
                 dr = Nothing
 
             Else
-                avhf = ""
+                s거래처명 = ""
                 tb거래처.Text = ""
                 lb거래처코드.Text = ""
             End If
@@ -184,10 +184,10 @@ Partial Public Class XVAT
     End Sub
 
     Private Sub XVAT_dt거래1_CloseUp(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles dt거래1.CloseUp, dt거래1.ValueChanged
-        ' Each transaction-date picker writes to the sheet only while aviq is True, so setting
-        ' picker values while aviq is False leaves rows 13–16 untouched. CloseUp and ValueChanged
+        ' Each transaction-date picker writes to the sheet only while is로드완료 is True, so setting
+        ' picker values while is로드완료 is False leaves rows 13–16 untouched. CloseUp and ValueChanged
         ' both fire it, which simply rewrites the same text.
-        If Not aviq Then Exit Sub
+        If Not is로드완료 Then Exit Sub
         With FpS매출
             ' Month and day are zero-padded to two digits; for example, 5 March gives "03" and
             ' "05". Picker 1 writes row 13, and pickers 2–4 write rows 14–16.
@@ -197,7 +197,7 @@ Partial Public Class XVAT
     End Sub
 
     Private Sub XVAT_dt거래2_CloseUp(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles dt거래2.CloseUp, dt거래2.ValueChanged
-        If Not aviq Then Exit Sub
+        If Not is로드완료 Then Exit Sub
         With FpS매출
             .Cells(14, 0).Text = util.STRZERO(dt거래2.Value.Month, 2)
             .Cells(14, 1).Text = util.STRZERO(dt거래2.Value.Day, 2)
@@ -205,7 +205,7 @@ Partial Public Class XVAT
     End Sub
 
     Private Sub XVAT_dt거래3_CloseUp(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles dt거래3.CloseUp, dt거래3.ValueChanged
-        If Not aviq Then Exit Sub
+        If Not is로드완료 Then Exit Sub
         With FpS매출
             .Cells(15, 0).Text = util.STRZERO(dt거래3.Value.Month, 2)
             .Cells(15, 1).Text = util.STRZERO(dt거래3.Value.Day, 2)
@@ -213,7 +213,7 @@ Partial Public Class XVAT
     End Sub
 
     Private Sub XVAT_dt거래4_CloseUp(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles dt거래4.CloseUp, dt거래4.ValueChanged
-        If Not aviq Then Exit Sub
+        If Not is로드완료 Then Exit Sub
         With FpS매출
             .Cells(16, 0).Text = util.STRZERO(dt거래4.Value.Month, 2)
             .Cells(16, 1).Text = util.STRZERO(dt거래4.Value.Day, 2)
@@ -279,10 +279,10 @@ Partial Public Class XVAT
         s조회시작일 = util.DTOC(dt거래검색1.Value, False, 0)
         s조회종료일 = util.DTOC(dt거래검색2.Value, False, 0)
 
-        ' aviw and avix are the years of the period's start and end. One table per year is
+        ' i조회시작연도 and i조회종료연도 are the years of the period's start and end. One table per year is
         ' queried, so a period spanning two years reads two tables.
-        aviw = util.CTOD(util.YEAR4(s조회시작일)).Year
-        avix = util.CTOD(util.YEAR4(s조회종료일)).Year
+        i조회시작연도 = util.CTOD(util.YEAR4(s조회시작일)).Year
+        i조회종료연도 = util.CTOD(util.YEAR4(s조회종료일)).Year
 
         ' sGROUP only supplies the GROUP BY list, and it varies with WORK and the collection-basis
         ' checkbox. The select list is always *.
@@ -303,7 +303,7 @@ Partial Public Class XVAT
         dt = New DataTable
 
         With FpS매출
-            For i = aviw To avix
+            For i = i조회시작연도 To i조회종료연도
 
                 ' Rows are kept when occurdat lies between s조회시작일 and s조회종료일 inclusive, taxtype is
                 ' below 3 (3 or below under 영세), and the customer appears as either sanja or chkdrgno.

@@ -381,7 +381,7 @@ Partial Public Class XVAT
         Dim f5DD As String
         Dim xxD, xyD As Date
         Dim ts As TimeSpan
-        If Not aviq Then Exit Sub
+        If Not is로드완료 Then Exit Sub
         Dim stD As String = STRZERO(config.x서버시계.Day, 2)
         ' The day is compared as a two-character string, so "05" orders before "20" as in numbers.
         If stD <= "20" Then

@@ -8,16 +8,16 @@ Partial Public Class XVAT
 
     Private avid As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avid")
     Private avie As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avie")
-    Private avif As String
-    Private avig As String
+    Private s화면설정 As String
+    Private s컬럼폭설정 As String
     Private avih As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avih")
     Private avii As String = enOkNhWuVuCNOPbMVj.eaFkVdCf4("XVAT.avii")
-    Private avij As String
-    Private avip As String
-    Private aviq As Boolean
+    Private s옵션설정 As String
+    Private s선택탭 As String
+    Private is로드완료 As Boolean
     Private avjm As System.Drawing.Color
     Private avjo As String = ""
-    Private avjx As String
+    Private s초기검색어 As String
 
     ''' <summary>
     ''' Runs after the window has closed and disposes the Fp매출 spread control.
@@ -27,15 +27,15 @@ Partial Public Class XVAT
     End Sub
 
     ''' <summary>
-    ''' Runs only while avjx holds text. It selects the first sort option, puts avjx in the search
-    ''' box and runs the search (A라인찾기). It then clears avjx, so the search happens once per value.
+    ''' Runs only while s초기검색어 holds text. It selects the first sort option, puts s초기검색어 in the search
+    ''' box and runs the search (A라인찾기). It then clears s초기검색어, so the search happens once per value.
     ''' </summary>
     Private Sub XVAT_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        If avjx <> "" Then
+        If s초기검색어 <> "" Then
             cb정렬.SelectedIndex = 0
-            tb검색.Text = avjx
+            tb검색.Text = s초기검색어
             A라인찾기(New Object, New System.EventArgs)
-            avjx = ""
+            s초기검색어 = ""
         End If
     End Sub
 
@@ -63,7 +63,7 @@ Partial Public Class XVAT
                 s설정 &= drSTR(fpS.Columns(i).Width, 3)
             Next
             ' Compared with the string F화면배치적용 loaded, so an unchanged layout is not rewritten.
-            If avif <> s설정 Then cfg(avie, s설정)
+            If s화면설정 <> s설정 Then cfg(avie, s설정)
 
             s설정 = ""
             ' Options string: sort index in chars 1-2, then the two dates. F화면배치적용 reads these as 10
@@ -78,7 +78,7 @@ Partial Public Class XVAT
             s설정 &= StrIF(ck수금액기준.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867038), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867044))
 
             ' The tab code F화면배치적용 read from char 25 is written back unchanged.
-            s설정 &= avip
+            s설정 &= s선택탭
 
             s설정 &= StrIF(ck전자신고예정포함.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867050), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867056))
             s설정 &= StrIF(ck최근설정기억.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867062), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867068)) 'ck최근설정기억
@@ -87,7 +87,7 @@ Partial Public Class XVAT
             s설정 &= ASPACE(avjo, 40)
             s설정 &= StrIF(ck오늘까지.Checked, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867074), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867080)) 'ck오늘까지
 
-            If avij <> s설정 Then cfg(avii, s설정)
+            If s옵션설정 <> s설정 Then cfg(avii, s설정)
 
         End If
     End Sub
@@ -223,13 +223,13 @@ Partial Public Class XVAT
             If WORK = 1 Then rd매출.Checked = True Else rd매입.Checked = True
 
             ' Set only after every control above has been set up.
-            aviq = True
-            Call avke()
+            is로드완료 = True
+            Call F국세청전송방법지우기()
 
         End If
     End Sub
 
-    Private Sub avke()
+    Private Sub F국세청전송방법지우기()
 
         lb국세청전송방법.Text = ""
 
@@ -242,30 +242,30 @@ Partial Public Class XVAT
     Private Sub F화면배치적용(ByVal b초기화 As Boolean)
         If enOkNhWuVuCNOPbMVj.e6EgGHlmH(21060) Then
 
-            avif = cfgRead(avie, "", "")
+            s화면설정 = cfgRead(avie, "", "")
 
 
-            ' An empty saved layout also discards any saved options, because avij is replaced by
+            ' An empty saved layout also discards any saved options, because s옵션설정 is replaced by
             ' avih here.
-            If b초기화 OrElse avif.Trim = "" Then '2015-03-31
+            If b초기화 OrElse s화면설정.Trim = "" Then '2015-03-31
 
                 b초기화 = True '초기화 위해
-                avif = avid
-                avij = avih
+                s화면설정 = avid
+                s옵션설정 = avih
             Else
-                avij = cfgRead(avii, "", "")
+                s옵션설정 = cfgRead(avii, "", "")
             End If
 
             ' Arguments are top, left, width and height, in that order. Example: a layout starting
             ' "07001000" followed by top "00050" and left "00100" gives top 50, left 100, width
             ' 1000 and height 700.
-            MainUt.F폼조정_독립(Me, CInt(drVAL(SUBS(avif, 9, 5), True)), CInt(drVAL(SUBS(avif, 14, 5), True)), CInt(drVAL(SUBS(avif, 5, 4), True)), CInt(drVAL(SUBS(avif, 1, 4), True)), False)
+            MainUt.F폼조정_독립(Me, CInt(drVAL(SUBS(s화면설정, 9, 5), True)), CInt(drVAL(SUBS(s화면설정, 14, 5), True)), CInt(drVAL(SUBS(s화면설정, 5, 4), True)), CInt(drVAL(SUBS(s화면설정, 1, 4), True)), False)
 
 
-            avig = SUBS(avif, 19, 10000000)
+            s컬럼폭설정 = SUBS(s화면설정, 19, 10000000)
             ' If the saved string has no column part, the widths come from the default layout
             ' avid.
-            If avig.Trim.Length = 0 Then avig = SUBS(avid, 19, 10000000)
+            If s컬럼폭설정.Trim.Length = 0 Then s컬럼폭설정 = SUBS(avid, 19, 10000000)
 
 
             Dim i As Integer, w As Integer
@@ -273,19 +273,19 @@ Partial Public Class XVAT
             For i = 0 To fpS.Columns.Count - 1
                 ' Column i reads chars i*3+1 to i*3+3. For example, column 2 reads chars 7-9. A
                 ' width of zero or less, or an unreadable one, becomes 30.
-                w = CInt(drVAL(SUBS(avig, i * 3 + 1, 3), True))
+                w = CInt(drVAL(SUBS(s컬럼폭설정, i * 3 + 1, 3), True))
                 fpS.Columns(i).Width = CSng(IIf(w <= 0, 30, w))
             Next
 
-            If drVAL(SUBS(avij, 1, 2), True) < cb정렬.Items.Count Then cb정렬.SelectedIndex = CInt(Val(SUBS(avij, 1, 2)))
+            If drVAL(SUBS(s옵션설정, 1, 2), True) < cb정렬.Items.Count Then cb정렬.SelectedIndex = CInt(Val(SUBS(s옵션설정, 1, 2)))
 
             ' In this default branch MinDate is left as it is, and dt1 and dt2 are built from the
             ' server clock.
-            If b초기화 OrElse avij.Trim = "" Then '2015-03-31
+            If b초기화 OrElse s옵션설정.Trim = "" Then '2015-03-31
                 dt1.Value = CTOD(drLEFT(DTOC(config.x서버시계, False, 0), 6) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867308))
                 dt2.Value = CTOD(ENDDAY(DTOC(config.x서버시계, False, 0)))
             Else
-                Dim wk As String = SUBS(avij, 3, 20)
+                Dim wk As String = SUBS(s옵션설정, 3, 20)
                 ' Saved dates can't go earlier than the start year in svSTARTYEAR.
                 dt1.MinDate = CTOD(drSTR(config.svSTARTYEAR, 4) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867316))
                 dt2.MinDate = dt1.MinDate
@@ -305,12 +305,12 @@ Partial Public Class XVAT
                 End If
             End If
 
-            ck유효건.Checked = BooIF(SUBS(avij, 23, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867348), True, False)
+            ck유효건.Checked = BooIF(SUBS(s옵션설정, 23, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867348), True, False)
             ck수금액기준.Checked = False
             ' The char at position 25 chooses the tab radio. Any unknown or empty code selects the
             ' all-invoices tab.
-            avip = SUBS(avij, 25, 1)
-            Select Case avip
+            s선택탭 = SUBS(s옵션설정, 25, 1)
+            Select Case s선택탭
                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867354) : rdtab종이계산서.Checked = True
                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867360) : rdtab전자계산서.Checked = True
                 Case enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867366) : rdtab외부전자계산서.Checked = True '외부전자계산서
@@ -319,11 +319,11 @@ Partial Public Class XVAT
                 Case Else : rdtab전체.Checked = True
             End Select
 
-            ck전자신고예정포함.Checked = BooIF(SUBS(avij, 26, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867384), True, False)
-            ck최근설정기억.Checked = BooIF(SUBS(avij, 27, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867390), True, False)
-            avjo = SUBS(avij, 28, 40)
+            ck전자신고예정포함.Checked = BooIF(SUBS(s옵션설정, 26, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867384), True, False)
+            ck최근설정기억.Checked = BooIF(SUBS(s옵션설정, 27, 1) = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867390), True, False)
+            avjo = SUBS(s옵션설정, 28, 40)
 
-            ck오늘까지.Checked = BooIF(SUBS(avij, 68, 1) <> enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867396), True, False)
+            ck오늘까지.Checked = BooIF(SUBS(s옵션설정, 68, 1) <> enOkNhWuVuCNOPbMVj.eaFkVdCf4(3867396), True, False)
             ' When checked, the end date is forced to Today, overriding the saved or default end
             ' date set above.
             If ck오늘까지.Checked Then dt2.Value = Today

@@ -3,15 +3,15 @@ Partial Public Class XVAT
 
     ''' <summary>
     ''' Resets the entry screen's layout. The default value is written to the configuration first,
-    ''' so the settings read back into avif right after already hold it. Only then are the title,
+    ''' so the settings read back into s화면설정 right after already hold it. Only then are the title,
     ''' widths and list redrawn from those settings.
     ''' </summary>
     Private Sub ctm폭양식디폴트_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm폭양식디폴트.Click
         Dim aa As Array = FreeFormUtil.F043_세금계산서등록화면()
         util.cfg("세금계산서등록화면", aa(0, 0))
 
-        ' avif is re-read with the avie and avid keys rather than the key just written.
-        avif = util.cfg(avie, avid)
+        ' s화면설정 is re-read with the avie and avid keys rather than the key just written.
+        s화면설정 = util.cfg(avie, avid)
         av제목표시()
         e폭표시(True)
         F읽기("")

@@ -18,11 +18,11 @@ Inherits System.Windows.Forms.Form
     Private s조회시작일 As String
     Private s조회종료일 As String
     ''' <summary>
-    ''' Row to select again after a read. When it is -1, avjj holds a 계산서키 to look for instead, and
-    ''' avjj is reset to 0 once that key is found.
+    ''' Row to select again after a read. When it is -1, i재선택계산서키 holds a 계산서키 to look for instead, and
+    ''' i재선택계산서키 is reset to 0 once that key is found.
     ''' </summary>
     Private i재선택행 As Int32
-    Private avjj As Int32
+    Private i재선택계산서키 As Int32
     ''' <summary>
     ''' Distinct 12-character 등록번호 values collected by F읽기. They are passed to VatUtil.P전자계산서SYNC
     ''' here and again in A전자계산서동기화읽기.
@@ -46,7 +46,7 @@ Inherits System.Windows.Forms.Form
     ''' rows instead of calling A빠른수정, and is then cleared.
     ''' </summary>
     Private avjw As Boolean
-    Private avjy As Boolean
+    Private is위탁 As Boolean
 #End Region
 
     ''' <summary>
@@ -88,7 +88,7 @@ Inherits System.Windows.Forms.Form
     ''' totals and selection.
     ''' </summary>
     Public Sub F읽기(Optional ByVal SQLautokey As String = "")
-        avjy = False
+        is위탁 = False
         A초기화(New Object, New EventArgs)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         s조회시작일 = DTOC(dt1.Value, False, 0)
@@ -152,7 +152,7 @@ Inherits System.Windows.Forms.Form
         ' The expanded run forces the void tab on and shows only 수정사유 '9' rows, whatever tab was
         ' checked before.
         If bb Then
-            aviq = False : rdtab무효계산서.Checked = True : aviq = True
+            is로드완료 = False : rdtab무효계산서.Checked = True : is로드완료 = True
             ab = ab & " AND 수정사유='9' "
             avjw = True
         ElseIf rdtab종이계산서.Checked Then
@@ -288,12 +288,12 @@ Inherits System.Windows.Forms.Form
             A빠른수정(New Object, New EventArgs)
         End If
         If fpS.RowCount > 0 Then
-            ' With i재선택행 at -1, the row whose 계산서키 equals avjj is selected. Otherwise i재선택행 is
+            ' With i재선택행 at -1, the row whose 계산서키 equals i재선택계산서키 is selected. Otherwise i재선택행 is
             ' reused if it is still in range, and row 0 is used if not.
-            If i재선택행 = -1 And avjj > 0 Then
+            If i재선택행 = -1 And i재선택계산서키 > 0 Then
                 For ad = 0 To fpS.RowCount - 1
-                    If avjj = fpS.Cells(ad, f.pos("계산서키", True, True)).Value Then
-                        fpS.SetActiveCell(ad, 0) : fpS.AddSelection(ad, 0, 1, 1) : fp.ShowRow(0, ad, FarPoint.Win.Spread.VerticalPosition.Center) : i재선택행 = ad : avjj = 0 : Exit For
+                    If i재선택계산서키 = fpS.Cells(ad, f.pos("계산서키", True, True)).Value Then
+                        fpS.SetActiveCell(ad, 0) : fpS.AddSelection(ad, 0, 1, 1) : fp.ShowRow(0, ad, FarPoint.Win.Spread.VerticalPosition.Center) : i재선택행 = ad : i재선택계산서키 = 0 : Exit For
                     End If
                 Next
             ElseIf i재선택행 < fpS.RowCount Then

@@ -191,9 +191,9 @@ Partial Public Class XVAT
         CMD.Parameters.Add("@INVCMD_TERMSPEC", Data.OleDb.OleDbType.Integer)
         CMD.Parameters.Add("@INVCMD_TERM", Data.OleDb.OleDbType.VarChar, 255)
         CMD.Parameters.Add("@INVCMD_PNCODE", Data.OleDb.OleDbType.VarChar, 50)
-        ' The three extra parameters exist only while avjy is True. The update statement appends
+        ' The three extra parameters exist only while is위탁 is True. The update statement appends
         ' the matching SET clauses under the same condition, through d.
-        If avjy = True Then     ' 위탁인경우
+        If is위탁 = True Then     ' 위탁인경우
             CMD.Parameters.Add("@INVCMD_INVAMDKEY", Data.OleDb.OleDbType.VarChar, 50).Value = ""
             CMD.Parameters.Add("@INVCMD_INVAMDDT", Data.OleDb.OleDbType.VarChar, 50).Value = util.DTOC4(dt작성.Value, False)
             CMD.Parameters.Add("@INVCMD_INVAMDSPEC", Data.OleDb.OleDbType.Integer).Value = Nothing
@@ -329,7 +329,7 @@ Partial Public Class XVAT
         End If
 
         CMD.Parameters("@INVCMD_PNCODE").Value = util.STRT(FpS매출.Cells(2, 4).Text, "-", "")          '주민번호
-        If avjy = True Then CMD.Parameters("@INVCMD_INVAMDKEY").Value = tb당초승인번호.Text.Trim
+        If is위탁 = True Then CMD.Parameters("@INVCMD_INVAMDKEY").Value = tb당초승인번호.Text.Trim
 
         ' avis "5" or "6" inserts a new INVCMD row. Any other value updates the record whose key
         ' sits in the grid's active row.
@@ -356,9 +356,9 @@ Partial Public Class XVAT
             End If
 
             Dim d As String = ""
-            ' These clauses are added only when avjy is True, matching the three parameters
+            ' These clauses are added only when is위탁 is True, matching the three parameters
             ' created under the same condition.
-            If avjy = True Then
+            If is위탁 = True Then
                 d = ",INVCMD_INVAMDKEY=@INVCMD_INVAMDKEY,INVCMD_INVAMDDT=@INVCMD_INVAMDDT,INVCMD_INVAMDSPEC=@INVCMD_INVAMDSPEC"
             End If
             CMD.CommandText = "UPDATE INVCMD SET INVCMD_MGTKEY=@INVCMD_MGTKEY,INVCMD_TAXGBN=@INVCMD_TAXGBN," & _
@@ -408,12 +408,12 @@ Partial Public Class XVAT
 
         ' SELECT @@IDENTITY is read on the same open connection right after the insert, so it
         ' returns the identity that insert produced. i재선택행 becomes -1, and the new value goes to
-        ' both avjj and the return value.
+        ' both i재선택계산서키 and the return value.
         If avis = "5" Or avis = "6" Then
             CMD.CommandText = "SELECT @@IDENTITY"
             i재선택행 = -1   ' 새로운 대금전송번호 발생
-            avjj = CInt(CMD.ExecuteScalar)
-            jjk = avjj
+            i재선택계산서키 = CInt(CMD.ExecuteScalar)
+            jjk = i재선택계산서키
         End If
 
         ' The log write takes the open CNN, so it has to stay ahead of the Close below. It runs
@@ -423,9 +423,9 @@ Partial Public Class XVAT
         End If
 
         CNN.Close()
-        ' avjy is cleared, so the next save builds neither the three extra parameters nor their
+        ' is위탁 is cleared, so the next save builds neither the three extra parameters nor their
         ' SET clauses unless it is set again.
-        avjy = False
+        is위탁 = False
         ' F읽기 runs before the tabs switch back.
         F읽기("")
 

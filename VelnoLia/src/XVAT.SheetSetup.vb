@@ -4,10 +4,10 @@ Partial Public Class XVAT
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' F시트지우기 resets this to 0 along with avhf whenever the sheet's input cells are cleared.
+    ''' F시트지우기 resets this to 0 along with s거래처명 whenever the sheet's input cells are cleared.
     ''' </summary>
     Private avhe As Integer
-    Private avhf As String
+    Private s거래처명 As String
     ''' <summary>
     ''' Prefix text that rd매출_CheckedChanged sets on each sales/purchases switch. F시트꾸미기 puts it in the sheet title
     ''' and rd매출_CheckedChanged puts it in the tab caption, so rd매출_CheckedChanged must run before F시트꾸미기.
@@ -234,7 +234,7 @@ Partial Public Class XVAT
 
     ''' <summary>
     ''' Blanks every cell listed in 시트셀목록, so it clears nothing unless F시트셀목록작성 has filled the list. It
-    ''' then resets avhe, avhf and the customer code label and text box.
+    ''' then resets avhe, s거래처명 and the customer code label and text box.
     ''' </summary>
     Private Sub F시트지우기(ByVal sheet As SheetView)
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21088) Then
@@ -251,7 +251,7 @@ Partial Public Class XVAT
             sheet.Cells(rowIdx, colIdx).Text = ""
         Next
         Me.avhe = 0
-        Me.avhf = ""
+        Me.s거래처명 = ""
         lb거래처코드.Text = ""
         tb거래처.Text = ""
     End Sub
@@ -309,9 +309,9 @@ Partial Public Class XVAT
         ck수금액기준.Visible = util.BooIF((WORK = 1), True, False)
 
 
-        ' The data reload with an empty argument happens only when aviq is true and only after all
+        ' The data reload with an empty argument happens only when is로드완료 is true and only after all
         ' the styling above.
-        If Not Me.aviq Then
+        If Not Me.is로드완료 Then
             Return
         End If
         Me.F읽기("")

@@ -323,10 +323,10 @@ Partial Public Class XVAT
     End Sub
 
     ''' <summary>
-    ''' Toggling either check box reloads the list once aviq allows it.
+    ''' Toggling either check box reloads the list once is로드완료 allows it.
     ''' </summary>
     Private Sub 자료읽기(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ck유효건.CheckedChanged, ck전자신고예정포함.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
         Call F읽기("")
     End Sub
 
@@ -335,68 +335,68 @@ Partial Public Class XVAT
     ''' sbRadioCheck runs for both, but only the newly checked tab reloads.
     ''' </summary>
     Private Sub sbRditab전체(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab전체.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
         Call sbRadioCheck()
         If rdtab전체.Checked = True Then
-            avip = "전체"
+            s선택탭 = "전체"
             Call F읽기("")
         End If
     End Sub
 
     Private Sub sbRditab종이계산서(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab종이계산서.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
         Call sbRadioCheck()
         If rdtab종이계산서.Checked = True Then
-            ' In this handler avip is assigned after the reload, so during F읽기 it still holds the
+            ' In this handler s선택탭 is assigned after the reload, so during F읽기 it still holds the
             ' previous tab's label.
             Call F읽기("")
-            avip = "종이계산서"
+            s선택탭 = "종이계산서"
         End If
     End Sub
 
     Private Sub sbRditab전자계산서(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab전자계산서.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
         Call sbRadioCheck()
         If rdtab전자계산서.Checked = True Then
-            avip = "전자계산서"
+            s선택탭 = "전자계산서"
             Call F읽기("")
         End If
     End Sub
 
     Private Sub sbRditab전자미전송(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab전자미전송.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
         Call sbRadioCheck()
         If rdtab전자미전송.Checked = True Then
-            avip = "전자미전송"
+            s선택탭 = "전자미전송"
             Call F읽기("")
         End If
     End Sub
 
     Private Sub sbRditab국세청제출(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab국세청제출.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
         Call sbRadioCheck()
         If rdtab국세청제출.Checked = True Then
-            avip = "국세청제출"
+            s선택탭 = "국세청제출"
             Call F읽기("")
         End If
     End Sub
 
     Private Sub sbRditab외부전자계산서(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab외부전자계산서.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
         Call sbRadioCheck()
         If rdtab외부전자계산서.Checked = True Then
-            avip = "외부전자계산서"
+            s선택탭 = "외부전자계산서"
             Call F읽기("")
         End If
 
     End Sub
 
     Private Sub sbRditab무효계산서(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab무효계산서.CheckedChanged
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
 
         Call sbRadioCheck()
 
-        ' The invalid-invoice tab sets avjw instead of avip before reloading.
+        ' The invalid-invoice tab sets avjw instead of s선택탭 before reloading.
         If rdtab무효계산서.Checked = True Then
             avjw = True
             Call F읽기("")
@@ -405,11 +405,11 @@ Partial Public Class XVAT
 
     Private Sub sbRditab수정계산서(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdtab수정계산서.CheckedChanged
 
-        If aviq = False Then Return
+        If is로드완료 = False Then Return
 
         Call sbRadioCheck()
 
-        ' The corrected-invoice tab reloads without changing avip or avjw.
+        ' The corrected-invoice tab reloads without changing s선택탭 or avjw.
         If rdtab수정계산서.Checked = True Then
             Call F읽기("")
         End If
@@ -418,7 +418,7 @@ Partial Public Class XVAT
     Private Sub 사업장담당호출(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb부서담당호출.SelectedIndexChanged
 
         ' Index 0 in the picker is ignored.
-        If aviq = False Or cb부서담당호출.SelectedIndex = 0 Then Exit Sub
+        If is로드완료 = False Or cb부서담당호출.SelectedIndex = 0 Then Exit Sub
 
 
         ' The entry text is split on commas. ReDim Preserve then fixes the array at six elements:

@@ -129,7 +129,7 @@ Partial Public Class XVAT
     ''' <summary>
     ''' All seven are Integer and start at 0.
     ''' </summary>
-    Dim avhp, avhq, avhr, aviw, avix, mNum6, mNum7 As Integer
+    Dim avhp, avhq, avhr, i조회시작연도, i조회종료연도, mNum6, mNum7 As Integer
     ''' <summary>
     ''' Decimal fields start at 0D. Decimal holds amounts exactly, without binary floating-point
     ''' rounding.
