@@ -5,9 +5,9 @@ Partial Public Class XORDER
     ' The two lost layout keys are given as markers of their own names: util.cfg keeps a key's first 10 characters,
     ' and "XORDER.autp" and "XORDER.auts" would both be "#XORDER.au".
     Private autp As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("autp")
-    Private autq As String
+    Private s화면설정 As String
     Private auts As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("auts")
-    Private autt As String
+    Private s온라인수주폭설정 As String
     Private auul As Boolean
     Private auum As Boolean
 #End Region
@@ -31,8 +31,8 @@ Partial Public Class XORDER
         Next
         st += util.StrIF(Me.ctm완료된내역숨기기.Checked, "1", "0")
 
-        ' The write is skipped when nothing has changed from the string held in autq.
-        If autq <> st Then
+        ' The write is skipped when nothing has changed from the string held in s화면설정.
+        If s화면설정 <> st Then
             util.cfg(autp, st)
         End If
 
@@ -60,8 +60,8 @@ Partial Public Class XORDER
         st += util.drSTR(CDec(Me.cb정렬.SelectedIndex), 2)
         st += util.StrIF(auum, "1", "0")
 
-        ' This is the same change check as above, made against autt.
-        If autt <> st Then util.cfg(auts, st)
+        ' This is the same change check as above, made against s온라인수주폭설정.
+        If s온라인수주폭설정 <> st Then util.cfg(auts, st)
         If WORK = 1 Then
             util.cfg("", util.DTOC(dt1.Value, False, 0))
         Else

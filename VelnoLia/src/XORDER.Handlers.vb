@@ -63,7 +63,7 @@ Partial Public Class XORDER
         ' Rows are only flagged through 삭제=1 one 주번 at a time, so a delete can be reversed in the
         ' table.
         For i = 0 To ar.Count - 1
-            ocmd.CommandText = "update " & autl & " set 삭제=1 where 주번=" & ar(i)   '삭제하지 않는다
+            ocmd.CommandText = "update " & s주문테이블 & " set 삭제=1 where 주번=" & ar(i)   '삭제하지 않는다
             ocmd.ExecuteNonQuery()
         Next
         ' A single log entry is written after all updates and carries the total count, not one
@@ -143,7 +143,7 @@ Partial Public Class XORDER
         Dim ocmd As OleDb.OleDbCommand = oconn.CreateCommand
 
         ' Only blank 주문번호 values become 0; rows with any other number are untouched.
-        ocmd.CommandText = "update " & autl & " set 주문번호=0 where 주문번호='' "
+        ocmd.CommandText = "update " & s주문테이블 & " set 주문번호=0 where 주문번호='' "
         ocmd.ExecuteNonQuery()
         oconn.Close()
 
@@ -174,7 +174,7 @@ Partial Public Class XORDER
         ocmd = oconn.CreateCommand
         ' Every row whose 주문번호 equals the active row's 패킹번호 text is marked, and 강제완료일 comes from
         ' DTOC on x가상시계.
-        ocmd.CommandText = "update " & autl & " set 강제완료=1, 강제완료일=" & DTOC(x가상시계, False, 0) & " where 주문번호=?"
+        ocmd.CommandText = "update " & s주문테이블 & " set 강제완료=1, 강제완료일=" & DTOC(x가상시계, False, 0) & " where 주문번호=?"
         ocmd.Parameters.AddWithValue("?", 패킹번호)
         ocmd.ExecuteNonQuery()
         oconn.Close()
@@ -228,7 +228,7 @@ Partial Public Class XORDER
 
         For i = 0 To iROW.Count - 1
             ' One update per checked order, with the number joined into the SQL as an integer.
-            ocmd.CommandText = "update " & autl & " set 강제완료=1, 강제완료일=" & DTOC(x가상시계, False, 0) & " where 주문번호=" & iROW(i)
+            ocmd.CommandText = "update " & s주문테이블 & " set 강제완료=1, 강제완료일=" & DTOC(x가상시계, False, 0) & " where 주문번호=" & iROW(i)
             ocmd.ExecuteNonQuery()
         Next
         oconn.Close()
@@ -276,7 +276,7 @@ Partial Public Class XORDER
             주문번호 = drVAL(fpS.Cells(iROW, auua.pos("주문번호", True, True)).Text, True)
 
             oconn = New OleDb.OleDbConnection(ConnStr)
-            주문SQL = "select * from " & autl & " where 주문번호=" & 주문번호
+            주문SQL = "select * from " & s주문테이블 & " where 주문번호=" & 주문번호
             oda = New OleDb.OleDbDataAdapter(주문SQL, oconn)
             odt = New DataTable
 

@@ -5,10 +5,10 @@ Partial Public Class XORDER
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' autl, autm and autn receive label text chosen by WORK in Load. autm and autn are then joined
+    ''' s주문테이블, autm and autn receive label text chosen by WORK in Load. autm and autn are then joined
     ''' into the sort choices, the grid column headers and the print button caption.
     ''' </summary>
-    Private autl As String
+    Private s주문테이블 As String
     Private autm As String
     Private autn As String
     ''' <summary>
@@ -70,11 +70,11 @@ Partial Public Class XORDER
         Me.cb온라인수주.Visible = (Me.WORK = 2)
 
         If Me.WORK = 1 Then
-            Me.autl = CustomStr(26004)
+            Me.s주문테이블 = CustomStr(26004)
             Me.autm = CustomStr(26010)
             Me.autn = CustomStr(26014)
         Else
-            Me.autl = CustomStr(26018)
+            Me.s주문테이블 = CustomStr(26018)
             Me.autm = CustomStr(26022)
             Me.autn = CustomStr(26026)
         End If

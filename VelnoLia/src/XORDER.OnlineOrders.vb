@@ -7,16 +7,16 @@ Imports FarPoint.Win.Spread.CellType
 
 Partial Public Class XORDER
     Inherits System.Windows.Forms.Form
-    Private aute As Integer '구매처
-    Private autg As Integer '사업장
+    Private i구매처 As Integer '구매처
+    Private i사업장 As Integer '사업장
     Private auud As OleDbCommand
     Private auue As OleDbDataReader
     Private auug As String
-    Private auuh As Integer
+    Private i온라인수주번호 As Integer
     Private auui As Integer
-    Private auuj As DataTable
+    Private dt주문 As DataTable
     Private auuk As String
-    Private Sub auvz(ByVal orderNos As ArrayList, ByVal orderKeys As ArrayList, ByVal onlineNos As ArrayList, ByVal custIds As ArrayList, ByVal patientIds As ArrayList, _
+    Private Sub F온라인수주적용(ByVal orderNos As ArrayList, ByVal orderKeys As ArrayList, ByVal onlineNos As ArrayList, ByVal custIds As ArrayList, ByVal patientIds As ArrayList, _
                      ByVal vatFlag As Boolean, ByVal kindFlag As Boolean)
         ' The wait cursor is set before any work and put back in the Finally block at the end of
         ' the method.
@@ -29,13 +29,13 @@ Partial Public Class XORDER
         ' patient ID is used. The date text drops "주문번호" from the first order key and keeps
         ' everything from its third character on.
         orderNo = orderNos(0) : dateText = SUBS(STRT(orderKeys(0), "주문번호", ""), 3, 10000000)
-        onlineNoText = onlineNos(0) : aute = custIds(0)
+        onlineNoText = onlineNos(0) : i구매처 = custIds(0)
         ' Takes characters 1-2, 3-4 and 5-6 of the date text, so "123456" becomes "12년34월56". Only
         ' the first two characters are later used as the LIKE prefix and as the year.
         auug = SUBS(dateText, 1, 2) + "년" + SUBS(dateText, 3, 2) + "월" + SUBS(dateText, 5, 2)
 
-        ' The numeric online order number is kept in auuh to find the OJHEADNO header below.
-        auuh = CInt(drVAL(onlineNoText, True))
+        ' The numeric online order number is kept in i온라인수주번호 to find the OJHEADNO header below.
+        i온라인수주번호 = CInt(drVAL(onlineNoText, True))
         idList = ""
         Try
         conn.Open()
@@ -54,21 +54,21 @@ Partial Public Class XORDER
         For idx = 0 To patientIds.Count - 1
             adapter.SelectCommand.Parameters.AddWithValue("?", patientIds(idx))
         Next
-        auuj = New DataTable
-        adapter.Fill(auuj)
-        ' auui and autg are reset on every call; autg is overwritten per row later in F입고전표생성.
+        dt주문 = New DataTable
+        adapter.Fill(dt주문)
+        ' auui and i사업장 are reset on every call; i사업장 is overwritten per row later in F입고전표생성.
         auui = 0
-        autg = 0 '공동:0
+        i사업장 = 0 '공동:0
         ' When no XORDERS row matches, nothing is written, and the message below reports 0.
-        If auuj.Rows.Count > 0 Then
+        If dt주문.Rows.Count > 0 Then
             FpGTITS_전표(conn)
             auud = conn.CreateCommand
             ' Values are concatenated into the SQL here rather than bound. The header is looked up
             ' with INOUTKIND 21, this supplier and the online order number.
             auud.CommandText = "SELECT  *  FROM  OJHEADNO  WHERE  YEAR  =  " + YEAR4(auug) _
                 + "  and  INOUTKIND = " + CStr(21) _
-                + "  and  구매처  =  " + CStr(aute) _
-                + "  and  온라인수주번호  =  " + CStr(auuh)
+                + "  and  구매처  =  " + CStr(i구매처) _
+                + "  and  온라인수주번호  =  " + CStr(i온라인수주번호)
             auue = auud.ExecuteReader
             ' Only the first matching header is used. Its JUNNO, 전표1 and 전표2 go to F입고전표생성, which
             ' copies the slip texts into the new header.
@@ -120,11 +120,11 @@ Partial Public Class XORDER
             Dim total As Decimal
 
             '단처리
-            custUnit = CInt(GuraeReadFast(conn, "SELECT [단위] FROM [CUSTOM] WHERE [거래처ID]=", aute, False, False))
+            custUnit = CInt(GuraeReadFast(conn, "SELECT [단위] FROM [CUSTOM] WHERE [거래처ID]=", i구매처, False, False))
             ' The sheet object is used for its fields and for slip numbering; its mDate comes from
             ' auuk, which must be set before this call.
             sheet = New TIOSHEET
-            sheet.mCust = aute : sheet.mSa = autg : sheet.InWorkKind = 3
+            sheet.mCust = i구매처 : sheet.mSa = i사업장 : sheet.InWorkKind = 3
             sheet.tb주문번호.Text = orderNo '이것에값을넣으면생성시 값을전표리더에주어서 주문번호를 읽도록한다
             sheet.mDate = auuk '조건에 읽은일자
             ' The new slip number is allocated with kind "21" and the sheet's date; rows and the
@@ -132,9 +132,9 @@ Partial Public Class XORDER
             sheet.mJunNo = sheet.F신규번호(conn, sheet.mDate, "", "21", False) '신규번호
             '잡매출금액차감
             If svMISU_MAX >= 1 Then
-                For rowIdx = 0 To auuj.Rows.Count - 1
-                    With auuj.Rows(rowIdx)
-                        autg = CInt(NullToNum(.Item("H_SABUN")))
+                For rowIdx = 0 To dt주문.Rows.Count - 1
+                    With dt주문.Rows(rowIdx)
+                        i사업장 = CInt(NullToNum(.Item("H_SABUN")))
                         ' Row values are assigned with implicit conversion; a DBNull in these
                         ' columns throws, and the catch at the end shows the message.
                         orderQty = .Item("수주량")
@@ -150,7 +150,7 @@ Partial Public Class XORDER
                     ' amount is built from.
                     convQty = checkQty
                     If auul Then
-                        PriceConv(conn, 0, sheet.mDate, 3, productId, aute, convQty, unitPrice, 0, 0, autg, "", True, False, False, Nothing)
+                        PriceConv(conn, 0, sheet.mDate, 3, productId, i구매처, convQty, unitPrice, 0, 0, i사업장, "", True, False, False, Nothing)
                     End If
 
                     ' The price is passed through TRA with xxPICPR and parsed back, so the amount
@@ -200,7 +200,7 @@ Partial Public Class XORDER
                 ' limit check covers the existing balance plus this order.
                 total = total + CUSTJAN_DATE(conn, sheet.mDate, sheet.mJunNo - 1, sheet.mCust, 0, 0, False)
                 '잔액검사(+잡금액) > <적색>에서말고 오더형태에서도 체크되어야 정합하다
-                If Not F적색한도전표제한(3, aute, 0, total) Then Exit Sub
+                If Not F적색한도전표제한(3, i구매처, 0, total) Then Exit Sub
             End If
             ' The row table name takes "00" plus the first two characters of the date, e.g. "12"
             ' gives XORDERS0012.
@@ -231,9 +231,9 @@ Partial Public Class XORDER
             ' encoded.
             Dim bigo As New IL91_BIGO2, orderUid As String, importTag As Integer
 
-            For rowIdx = 0 To auuj.Rows.Count - 1
-                With auuj.Rows(rowIdx)
-                    autg = CInt(NullToNum(.Item("H_SABUN")))
+            For rowIdx = 0 To dt주문.Rows.Count - 1
+                With dt주문.Rows(rowIdx)
+                    i사업장 = CInt(NullToNum(.Item("H_SABUN")))
                     orderQty = .Item("수주량")
                     wonPrice = .Item("수주단가:원화")
                     checkQty = .Item("검수량")
@@ -246,7 +246,7 @@ Partial Public Class XORDER
                 End With
                 convQty = checkQty
                 If auul Then
-                    PriceConv(conn, 0, sheet.mDate, 3, productId, aute, convQty, unitPrice, 0, 0, autg, "", True, False, False, Nothing)
+                    PriceConv(conn, 0, sheet.mDate, 3, productId, i구매처, convQty, unitPrice, 0, 0, i사업장, "", True, False, False, Nothing)
                 End If
                 unitPrice = drVAL(TRA(unitPrice, xxPICPR, , -1, -1), True)
                 amount = checkQty * unitPrice
@@ -305,7 +305,7 @@ Partial Public Class XORDER
                 auud.Parameters("WWPQTNO").Value = checkQty
                 auud.Parameters("WWPAMT").Value = amount
                 auud.Parameters("WWVAT").Value = vat
-                auud.Parameters("WWCHULSA").Value = autg
+                auud.Parameters("WWCHULSA").Value = i사업장
                 auud.Parameters("WWSACUST").Value = IntIF(saCust > 0, sheet.mCust, 0) '사업장공통
                 auud.Parameters("WWPRCCD").Value = 0
                 auud.Parameters("WWPDANGA").Value = bigo.Encoding()
@@ -331,7 +331,7 @@ Partial Public Class XORDER
             note2 = ""
             '입고오더
             auud.CommandText = "  INSERT  INTO  OJHEADNO (YEAR,INOUTKIND,JUNNO,구매처,H_SACUST,H_ZJUMUN,COM_BAN001,COM_BAN002,전표1,전표2) " _
-                              + "VALUES (" + YEAR4(sheet.mDate) + "," + CStr(IntIF(kindFlag, 17, 3)) + "," + CStr(sheet.mJunNo) + "," + CStr(aute) + "," + CStr(autg) _
+                              + "VALUES (" + YEAR4(sheet.mDate) + "," + CStr(IntIF(kindFlag, 17, 3)) + "," + CStr(sheet.mJunNo) + "," + CStr(i구매처) + "," + CStr(i사업장) _
                               + ",'" + Replace(orderNo, "'", "''") + "','" + note1 + "','" + note2 + "','" _
                               + Replace(slip1, "'", "''") + "','" + Replace(slip2, "'", "''") + "')"
             auud.ExecuteNonQuery()

@@ -107,7 +107,7 @@ Partial Public Class XORDER
         Next zi
 
         ' Target rows are those of tmsmd plus the suffix whose itaxbalno equals sbalsing.
-        Dim msmdSuffix As String = autl
+        Dim msmdSuffix As String = s주문테이블
         Dim oleCmd As OleDb.OleDbCommand = oleconn.CreateCommand
         strsql = "Select * from " & "tmsmd" & msmdSuffix & " where itaxbalno=?"
         mbm = New OleDbDataAdapter(strsql, oleconn)

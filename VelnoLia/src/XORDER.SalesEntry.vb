@@ -47,7 +47,7 @@ Partial Public Class XORDER
         Cb = New OleDbCommandBuilder(Ds)
         dt = New DataTable
         Ds.Fill(dt)
-        ' If no row matches nSerial, nothing is written, the autl table is left alone, and neither
+        ' If no row matches nSerial, nothing is written, the s주문테이블 table is left alone, and neither
         ' F주문품목요약 nor the message runs.
         If dt.Rows.Count > 0 Then
             With dt.Rows(0)
@@ -55,9 +55,9 @@ Partial Public Class XORDER
             End With
             Ds.Update(dt)
 
-            ' This second write runs only after the first row was found and saved. If no autl row
+            ' This second write runs only after the first row was found and saved. If no s주문테이블 row
             ' matches j, it is skipped and the first change stays in place.
-            SelQry = "SELECT * FROM " & autl & " WHERE SERIAL = " & j
+            SelQry = "SELECT * FROM " & s주문테이블 & " WHERE SERIAL = " & j
             Ds = New OleDbDataAdapter(SelQry, Db)
             Cb = New OleDbCommandBuilder(Ds)
             Dt2 = New DataTable

@@ -251,7 +251,7 @@ Partial Public Class XORDER
         Dim Item As XORDERedit
         Item = New XORDERedit
         Item.is추가 = True
-        Item.FILE = autl
+        Item.FILE = s주문테이블
         Item.WorkName = autm
         Item.WorkName2 = autn
         ' The dialog receives this form's column map and sheet, so it works on the same grid.
@@ -288,7 +288,7 @@ Partial Public Class XORDER
         Dim Item As XORDERedit
         Item = New XORDERedit
         Item.is추가 = False
-        Item.FILE = autl
+        Item.FILE = s주문테이블
         Item.WorkName = autm
         Item.WorkName2 = autn
         Item.f = auua

@@ -23,16 +23,16 @@ Partial Public Class XORDER
     ''' </summary>
     Private Sub F화면설정읽기()
         If e6EgGHlmH(20816) Then
-            autq = util.cfgRead(autp, auto, "")
+            s화면설정 = util.cfgRead(autp, auto, "")
             ' Characters 1 to 18 hold form geometry and column widths start at character 19. A
             ' blank string, or one with nothing past character 18, is replaced wholesale by the
             ' default in auto.
-            If autq.Trim = "" Or util.SUBS(autq, 19, 10000000) = "" Then autq = auto
+            If s화면설정.Trim = "" Or util.SUBS(s화면설정, 19, 10000000) = "" Then s화면설정 = auto
             ' The four geometry fields are taken in the order chars 9–13, 14–18, 5–8, 1–4, and
             ' util.drVAL turns a blank field into a number before CInt.
-            Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(autq, 9, 5), True)), CInt(util.drVAL(util.SUBS(autq, 14, 5), True)), CInt(util.drVAL(util.SUBS(autq, 5, 4), True)), CInt(util.drVAL(util.SUBS(autq, 1, 4), True)), False)
+            Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(s화면설정, 9, 5), True)), CInt(util.drVAL(util.SUBS(s화면설정, 14, 5), True)), CInt(util.drVAL(util.SUBS(s화면설정, 5, 4), True)), CInt(util.drVAL(util.SUBS(s화면설정, 1, 4), True)), False)
 
-            Dim a As String = util.SUBS(autq, 19, 10000000)
+            Dim a As String = util.SUBS(s화면설정, 19, 10000000)
             ' If the width section is blank, only that section falls back to the default, so saved
             ' geometry is still kept.
             If a.Trim.Length = 0 Then a = util.SUBS(auto, 19, 10000000)
@@ -51,11 +51,11 @@ Partial Public Class XORDER
             ctm완료된내역숨기기.Checked = util.BooIF(util.SUBS(a, 1, 1) = eaFkVdCf4(3835692), True, False)
 
             '【온라인수주】
-            autt = util.cfgRead(auts, autr, "")
+            s온라인수주폭설정 = util.cfgRead(auts, autr, "")
             ' The order-grid string has no geometry prefix: FpGTITS widths start at character 1
             ' and a blank string falls back to autr.
-            If autt.Trim = "" Then autt = autr
-            a = autt
+            If s온라인수주폭설정.Trim = "" Then s온라인수주폭설정 = autr
+            a = s온라인수주폭설정
             For i As Integer = 0 To FpGTITS.Columns.Count - 1
                 Dim f As Integer = CInt(util.drVAL(util.SUBS(a, i * 3 + 1, 3), True))
                 FpGTITS.Columns(i).Width = IIf(f <= 0, 30, f)
@@ -128,7 +128,7 @@ Partial Public Class XORDER
             ' The hide-completed option narrows only the work-order query. Orders still load, but
             ' an order whose work rows are all excluded gets no grid row.
             sql3 = "" : If ctm완료된내역숨기기.Checked Then sql3 = eaFkVdCf4(3836466)
-            sql = eaFkVdCf4(3836498) & autl & eaFkVdCf4(3836642) & autj & eaFkVdCf4(3836784) & autk & eaFkVdCf4(3836822) & sql3 & eaFkVdCf4(3836828)
+            sql = eaFkVdCf4(3836498) & s주문테이블 & eaFkVdCf4(3836642) & autj & eaFkVdCf4(3836784) & autk & eaFkVdCf4(3836822) & sql3 & eaFkVdCf4(3836828)
             da = New OleDb.OleDbDataAdapter(sql, objConn) : WorkDT = New DataTable : da.Fill(WorkDT)
             objConn.Close()
 
@@ -260,9 +260,9 @@ Partial Public Class XORDER
             End If
             Dim DGTT As Integer = util.IntIF(WORK = 1, 13, 21)
 
-            ' Uses the same date text and autl as the order query in F주문목록읽기, so both grids cover the
+            ' Uses the same date text and s주문테이블 as the order query in F주문목록읽기, so both grids cover the
             ' same range.
-            sql = eaFkVdCf4(3838058) & autl & eaFkVdCf4(3838454) & autj & eaFkVdCf4(3838954) & autk & eaFkVdCf4(3838992) & 검색사건 & eaFkVdCf4(3838998)
+            sql = eaFkVdCf4(3838058) & s주문테이블 & eaFkVdCf4(3838454) & autj & eaFkVdCf4(3838954) & autk & eaFkVdCf4(3838992) & 검색사건 & eaFkVdCf4(3838998)
             da = New OleDb.OleDbDataAdapter(sql, objConn) : auub = New DataTable : da.Fill(auub)
 
             ' The title shows autm followed by the unfiltered row count of auub.

@@ -322,7 +322,7 @@ Partial Public Class XORDER
                     sQTY.Add(QTY)
                     sSTOCK.Add(CNT)
                     ' Only detail-grid selections record item codes, and those codes send the
-                    ' selection to auvz further down.
+                    ' selection to F온라인수주적용 further down.
                     sCode.Add(fpS.Cells(L, fS.pos("코드", True, True)).Text)
                 End If
             Next
@@ -346,7 +346,7 @@ Partial Public Class XORDER
         If sCode.Count > 0 Then
             ' The flag is True when only some of the detail rows are ticked, for example 3 of 5,
             ' and False when every row is ticked.
-            auvz(sDate, sDate1, sQTY, sSTOCK, sCode, BooIF(fpS.RowCount <> sCode.Count, True, False), nV)
+            F온라인수주적용(sDate, sDate1, sQTY, sSTOCK, sCode, BooIF(fpS.RowCount <> sCode.Count, True, False), nV)
             Exit Sub
         End If
 
