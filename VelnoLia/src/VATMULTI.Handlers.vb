@@ -9,7 +9,7 @@ Partial Public Class VATMULTI
     ''' and it stays 0 when the picker returns nothing.
     ''' </summary>
     Private i선택거래처코드 As Integer
-    Private apho As String
+    Private s거래처명 As String
     ''' <summary>
     ''' Employee code from the first element MAINUT3.S_EDIT returns; a value below 1 means no
     ''' employee was chosen, and the rest of the pick is skipped.
@@ -30,8 +30,8 @@ Partial Public Class VATMULTI
     ''' Layout string laid out as fixed-width slices: four numeric fields in its first 18
     ''' characters, then three characters per grid column, then the option flags.
     ''' </summary>
-    Private apit As String
-    Private apiu As String
+    Private s화면설정 As String
+    Private s컬럼폭설정 As String
     ''' <summary>
     ''' Picker mode flag: the Enter-key handlers clear it before calling a picker, and every picker
     ''' call sets it back to True.
@@ -55,29 +55,29 @@ Partial Public Class VATMULTI
 
         ' A blank saved layout falls back to apir, so the slices below always read the default
         ' rather than spaces.
-        apit = util.cfgRead(apis, apir, "")
-        If apit.Trim = "" Then apit = apir
+        s화면설정 = util.cfgRead(apis, apir, "")
+        If s화면설정.Trim = "" Then s화면설정 = apir
         ' The four numeric fields at character positions 1, 5, 9 and 14 are passed to
         ' MainUt.F폼조정_독립 in reverse slice order.
-        MainUt.F폼조정_독립(Me, drVAL(SUBS(apit, 9, 5), True), drVAL(SUBS(apit, 14, 5), True), drVAL(SUBS(apit, 5, 4), True), drVAL(SUBS(apit, 1, 4), True), False)
+        MainUt.F폼조정_독립(Me, drVAL(SUBS(s화면설정, 9, 5), True), drVAL(SUBS(s화면설정, 14, 5), True), drVAL(SUBS(s화면설정, 5, 4), True), drVAL(SUBS(s화면설정, 1, 4), True), False)
 
         ' Everything from character 19 on holds column widths and then the option flags.
-        apiu = SUBS(apit, 19, 10000000)
+        s컬럼폭설정 = SUBS(s화면설정, 19, 10000000)
         ' If the saved string ends before character 19, the default's tail is used instead.
-        If apiu.Trim.Length = 0 Then apiu = SUBS(apir, 19, 10000000)
+        If s컬럼폭설정.Trim.Length = 0 Then s컬럼폭설정 = SUBS(apir, 19, 10000000)
 
         Dim X, XX As Integer
         For X = 0 To FpS.Columns.Count - 1
             ' Column X reads its width from characters X*3+1 to X*3+3; for column 2 that is
             ' characters 7 to 9, so "085" gives width 85.
-            XX = drVAL(SUBS(apiu, X * 3 + 1, 3), True)
+            XX = drVAL(SUBS(s컬럼폭설정, X * 3 + 1, 3), True)
             ' A blank, zero or negative field gives width 30, so no column is hidden by a short or
             ' damaged layout string.
             FpS.Columns(X).Width = IIf(XX <= 0, 30, XX)
         Next
 
         '추가조건
-        Dim A정렬 As String : A정렬 = SUBS(apiu, FpS.Columns.Count * 3 + 1, 10000000)
+        Dim A정렬 As String : A정렬 = SUBS(s컬럼폭설정, FpS.Columns.Count * 3 + 1, 10000000)
 
         Dim temp As String : temp = SUBS(A정렬, 3, 20)
         '카드장부만
@@ -200,8 +200,8 @@ Partial Public Class VATMULTI
         ' leaves i선택거래처코드 at 0 and the text box unchanged.
         If G(0) > 0 Then
             i선택거래처코드 = G(0)
-            apho = G(1)
-            tb거래처.Text = apho
+            s거래처명 = G(1)
+            tb거래처.Text = s거래처명
             bt인쇄.Enabled = True
         End If
 

@@ -173,9 +173,9 @@ Partial Public Class VATMULTI
         End If
 
 
-        ' The setting is written only when the string differs from apit, so an unchanged layout
+        ' The setting is written only when the string differs from s화면설정, so an unchanged layout
         ' causes no write.
-        If apit <> s Then cfg(apis, s)
+        If s화면설정 <> s Then cfg(apis, s)
 
 
         ' This restores the FPART value that 화면초기화 saved and blanked on opening. It is restored

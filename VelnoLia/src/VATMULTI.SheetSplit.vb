@@ -15,14 +15,14 @@ Partial Public Class VATMULTI
     ''' Indexed by FpsDB row number, so it needs at least as many slots as FpsDB has rows.
     ''' </summary>
     Dim apjd() As ArrayList
-    Dim apje() As String ' 일자
-    Dim apjg() As Integer ' 품목코드
-    Dim apjh() As Decimal ' 단가
-    Dim apji() As Decimal ' 부가세단가
-    Dim apjj() As Decimal ' 공급가
-    Dim apjk() As Decimal ' 세액
-    Dim apjm() As String ' 규격
-    Dim apjn() As String ' 품목명
+    Dim a일자() As String ' 일자
+    Dim a품목코드() As Integer ' 품목코드
+    Dim a단가() As Decimal ' 단가
+    Dim a부가세단가() As Decimal ' 부가세단가
+    Dim a공급가() As Decimal ' 공급가
+    Dim a세액() As Decimal ' 세액
+    Dim a규격() As String ' 규격
+    Dim a품목명() As String ' 품목명
 
     Dim apjp As fp유틸
 
@@ -57,7 +57,7 @@ Partial Public Class VATMULTI
         ' The first item replaces this with the customer code before the buyer lookups read it.
         apib = CInt(FpS.Cells(s, apjo.pos("N품목코드", True, True)).Value)
 
-        For j = 0 To apje.GetUpperBound(0)
+        For j = 0 To a일자.GetUpperBound(0)
 
             ' nind counts the items handled so far; values 1 to 3 map to numbered slots, and 4 and
             ' above are pooled.
@@ -67,13 +67,13 @@ Partial Public Class VATMULTI
             ' and tax to both the pooled and the grand totals, then jumps to k1, so its name is
             ' still stored but no slot is written.
             If nind >= 4 Then
-                합계단가합 = 합계단가합 + apjj(j)
-                합계세액합 = 합계세액합 + apjk(j)
-                단가합 = 단가합 + apjj(j)
-                세액합 = 세액합 + apjk(j)
+                합계단가합 = 합계단가합 + a공급가(j)
+                합계세액합 = 합계세액합 + a세액(j)
+                단가합 = 단가합 + a공급가(j)
+                세액합 = 세액합 + a세액(j)
                 If nind = 4 Then
                     ' The pooled entry's label comes from the fourth item only.
-                    v외품목명 = CStr(ItemUT.ItemRead("품목명", apjg(j), False, False))
+                    v외품목명 = CStr(ItemUT.ItemRead("품목명", a품목코드(j), False, False))
                 End If
                 GoTo k1
             End If
@@ -162,13 +162,13 @@ Partial Public Class VATMULTI
 
 k1:
 
-            ' Runs for every item, pooled ones included, so apjn and apjm end up filled for all
+            ' Runs for every item, pooled ones included, so a품목명 and a규격 end up filled for all
             ' items.
-            v품목명 = CStr(ItemUT.ItemReadFast(ParamConn, "품목명", apjg(j), False, False))
+            v품목명 = CStr(ItemUT.ItemReadFast(ParamConn, "품목명", a품목코드(j), False, False))
             v규격 = ""
             If util.cfg숫자("필지규격사용", , "") = 1 Then
 
-                g1 = CStr(ItemUT.ItemReadFast(ParamConn, "필지앞", apjg(j), False, False))
+                g1 = CStr(ItemUT.ItemReadFast(ParamConn, "필지앞", a품목코드(j), False, False))
                 g2 = util.drLEFT(g1, 2)
                 ' g2 is the first two characters of 필지앞, and m1위변 is the two characters that
                 ' util.SUBS takes from position 11.
@@ -177,13 +177,13 @@ k1:
                 If g2.Trim.Length > 0 Then
                     ' The name becomes item name, a space, g2, a hyphen, m1위변, then 필지뒤; the spec
                     ' becomes 숲 only when g2 is not blank.
-                    v품목명 = CStr(ItemUT.ItemReadFast(ParamConn, "품목명", apjg(j), False, False) & " " & g2 & "-" & m1위변 & "" & ItemUT.ItemReadFast(ParamConn, "필지뒤", apjg(j), False, False))
+                    v품목명 = CStr(ItemUT.ItemReadFast(ParamConn, "품목명", a품목코드(j), False, False) & " " & g2 & "-" & m1위변 & "" & ItemUT.ItemReadFast(ParamConn, "필지뒤", a품목코드(j), False, False))
                     v규격 = "숲"
                 End If
             End If
 
-            apjn(j) = v품목명
-            apjm(j) = v규격
+            a품목명(j) = v품목명
+            a규격(j) = v규격
 
             ' Pooled items already added to the grand totals above, so each item is counted once.
             If nind < 4 Then
@@ -194,24 +194,24 @@ k1:
                     If FpS.Cells(s, apjo.pos("N작성일자", True, True)).Text.Trim.Length = 21 Then
                         FpsDB.Cells(i, apjp.pos("발행일자" + util.PSTR(nind), True, True)).Text = util.SUBS(FpS.Cells(s, apjo.pos("N작성일자", True, True)).Text, 12, 10000000)
                     Else
-                        ' The item's own date from apje is used only when no fixed date is set and
+                        ' The item's own date from a일자 is used only when no fixed date is set and
                         ' the source date is not 21 characters long.
-                        FpsDB.Cells(i, apjp.pos("발행일자" + util.PSTR(nind), True, True)).Text = util.YEAR4(apje(j))
+                        FpsDB.Cells(i, apjp.pos("발행일자" + util.PSTR(nind), True, True)).Text = util.YEAR4(a일자(j))
                     End If
                 End If
 
-                합계단가합 = 합계단가합 + apjj(j)
-                합계세액합 = 합계세액합 + apjk(j)
+                합계단가합 = 합계단가합 + a공급가(j)
+                합계세액합 = 합계세액합 + a세액(j)
 
                 ' This slot gets the composed name with any parcel parts, while the next field
                 ' gets the plain item name.
-                FpsDB.Cells(i, apjp.pos("공급핵심필드01-28" + util.PSTR(nind), True, True)).Text = apjn(j)
-                FpsDB.Cells(i, apjp.pos("품목" + util.PSTR(nind), True, True)).Text = CStr(ItemUT.ItemReadFast(ParamConn, "품목명", apjg(j), False, False))
-                FpsDB.Cells(i, apjp.pos("단가" + util.PSTR(nind), True, True)).Text = util.TRA(apjh(j), config.xxPICEA, , -1, -1)
-                FpsDB.Cells(i, apjp.pos("부가세" + util.PSTR(nind), True, True)).Text = util.TRA(apji(j), config.xxPICPR, , -1, -1)
-                FpsDB.Cells(i, apjp.pos("공급가액" + util.PSTR(nind), True, True)).Text = util.TRG(apjj(j), config.xxPICGUM)
-                FpsDB.Cells(i, apjp.pos("세액" + util.PSTR(nind), True, True)).Text = util.TRG(apjk(j), config.xxPICGUM)
-                FpsDB.Cells(i, apjp.pos("규격" + util.PSTR(nind), True, True)).Text = apjm(j)
+                FpsDB.Cells(i, apjp.pos("공급핵심필드01-28" + util.PSTR(nind), True, True)).Text = a품목명(j)
+                FpsDB.Cells(i, apjp.pos("품목" + util.PSTR(nind), True, True)).Text = CStr(ItemUT.ItemReadFast(ParamConn, "품목명", a품목코드(j), False, False))
+                FpsDB.Cells(i, apjp.pos("단가" + util.PSTR(nind), True, True)).Text = util.TRA(a단가(j), config.xxPICEA, , -1, -1)
+                FpsDB.Cells(i, apjp.pos("부가세" + util.PSTR(nind), True, True)).Text = util.TRA(a부가세단가(j), config.xxPICPR, , -1, -1)
+                FpsDB.Cells(i, apjp.pos("공급가액" + util.PSTR(nind), True, True)).Text = util.TRG(a공급가(j), config.xxPICGUM)
+                FpsDB.Cells(i, apjp.pos("세액" + util.PSTR(nind), True, True)).Text = util.TRG(a세액(j), config.xxPICGUM)
+                FpsDB.Cells(i, apjp.pos("규격" + util.PSTR(nind), True, True)).Text = a규격(j)
 
             End If
         Next
@@ -236,21 +236,21 @@ k1:
         End If
 
 
-        ' Grand totals are the sums of apjj and apjk over all items.
+        ' Grand totals are the sums of a공급가 and a세액 over all items.
         FpsDB.Cells(i, apjp.pos("총공급가액", True, True)).Text = util.TRG(합계단가합, config.xxPICGUM)
         FpsDB.Cells(i, apjp.pos("총세액", True, True)).Text = util.TRG(합계세액합, config.xxPICGUM)
 
         ' Replaces any earlier detail list for this row.
         apjd(i) = New ArrayList
 
-        For j = 0 To apje.GetUpperBound(0)
+        For j = 0 To a일자.GetUpperBound(0)
             ' When 품목별합산처리 is checked, items with code 0 are left out; when it is unchecked, every
             ' item is listed.
-            If ck품목별합산처리.Checked = False Or (ck품목별합산처리.Checked = True And (apjg(j) <> 0)) Then
+            If ck품목별합산처리.Checked = False Or (ck품목별합산처리.Checked = True And (a품목코드(j) <> 0)) Then
                 ' Each entry holds 0, the text of FpsDB's 총공급가액 column, the item name, the 대분류
                 ' value, the unit price, the VAT unit price, the supply value, the tax, the spec,
                 ' and 대분류 again.
-                apjd(i).Add(New Object() {0, FpsDB.Cells(i, apjp.pos("총공급가액", True, True)).Text, apjn(j), ItemUT.ItemReadFast(ParamConn, "대분류", apjg(j), False, False), apjh(j), apji(j), apjj(j), apjk(j), apjm(j), ItemUT.ItemReadFast(ParamConn, "대분류", apjg(j), False, False)})
+                apjd(i).Add(New Object() {0, FpsDB.Cells(i, apjp.pos("총공급가액", True, True)).Text, a품목명(j), ItemUT.ItemReadFast(ParamConn, "대분류", a품목코드(j), False, False), a단가(j), a부가세단가(j), a공급가(j), a세액(j), a규격(j), ItemUT.ItemReadFast(ParamConn, "대분류", a품목코드(j), False, False)})
             End If
         Next
 

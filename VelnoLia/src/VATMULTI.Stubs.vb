@@ -15,12 +15,12 @@ Partial Public Class VATMULTI
     ''' issue from them as it does for F세부발행's lines. False: not issued (the caller closes and stops).
     ''' </summary>
     Public Function F한줄발행(ByVal ParamConn As System.Data.OleDb.OleDbConnection, ByVal s As Integer) As Boolean
-        apje = {util.drLEFT(FpS.Cells(s, apjo.pos("N작성일자", True, True)).Text, 10)}
-        apjg = {CInt(FpS.Cells(s, apjo.pos("N품목코드", True, True)).Value)}
-        apjj = New Decimal() {util.drVAL(FpS.Cells(s, apjo.pos("공급가액", True, True)).Text, True)}
-        apjk = New Decimal() {util.drVAL(FpS.Cells(s, apjo.pos("세액", True, True)).Text, True)}
-        apjh = apjj : apji = apjk
-        ReDim apjm(0), apjn(0)
+        a일자 = {util.drLEFT(FpS.Cells(s, apjo.pos("N작성일자", True, True)).Text, 10)}
+        a품목코드 = {CInt(FpS.Cells(s, apjo.pos("N품목코드", True, True)).Value)}
+        a공급가 = New Decimal() {util.drVAL(FpS.Cells(s, apjo.pos("공급가액", True, True)).Text, True)}
+        a세액 = New Decimal() {util.drVAL(FpS.Cells(s, apjo.pos("세액", True, True)).Text, True)}
+        a단가 = a공급가 : a부가세단가 = a세액
+        ReDim a규격(0), a품목명(0)
         Return F낱장분리기(ParamConn, s)
     End Function
 End Class
