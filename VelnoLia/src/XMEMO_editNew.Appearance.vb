@@ -30,11 +30,11 @@ Partial Public Class XMEMO_editNew
     Dim s마지막저장글 As String
 
     ''' <summary>
-    ''' Filled by F덧글색상읽기 as parallel arrays: each row's value goes into aueg, and the colour at the
-    ''' same index goes into aueh.
+    ''' Filled by F덧글색상읽기 as parallel arrays: each row's value goes into a덧글사용자, and the colour at the
+    ''' same index goes into a덧글색상.
     ''' </summary>
-    Dim aueg() As String
-    Dim aueh() As Color
+    Dim a덧글사용자() As String
+    Dim a덧글색상() As Color
     ''' <summary>
     ''' Set by F변경상태설정 when isMainChange is True and cleared with auek when the state is reset. Every
     ''' handler here passes False, so they set auek instead.
@@ -373,15 +373,15 @@ Partial Public Class XMEMO_editNew
 
         Dim _sUserSpace As String = ""
 
-        ReDim aueg(dt.Rows.Count - 1)
-        ReDim aueh(dt.Rows.Count - 1)
+        ReDim a덧글사용자(dt.Rows.Count - 1)
+        ReDim a덧글색상(dt.Rows.Count - 1)
         For index = 0 To dt.Rows.Count - 1
             With dt.Rows(index)
                 ' Takes the colour text from a fixed-position substring of the column. When it
                 ' cannot be converted, the body text colour is used as the fallback.
                 _sUserSpace = util.SUBS(util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812198))), 16, 15)
-                aueg(index) = .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812216))
-                aueh(index) = util.F컬러변환(_sUserSpace, Me.tb본문.ForeColor)
+                a덧글사용자(index) = .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3812216))
+                a덧글색상(index) = util.F컬러변환(_sUserSpace, Me.tb본문.ForeColor)
             End With
         Next
     End Sub

@@ -9,7 +9,7 @@ Partial Public Class XMEMO_editNew
     Dim aucu As Boolean '그룹메시지 혹은 답글인경우, 전체 읽으나 안읽으나 상관없이 보이기위해서
     Dim aucv As Boolean '답글강제표시(첫글은 사용자별로 따로 보이지만, 답글은 전체보이도록)
     Dim aucw As Boolean '수정된 주요사연의 종료후 답글
-    Dim aucx As Boolean '공개-비공개
+    Dim is공개 As Boolean '공개-비공개
 
     Dim aucz As Boolean '글씨쓰고 바로전송된경우 *미독리스트 최신화 용
 
@@ -19,8 +19,8 @@ Partial Public Class XMEMO_editNew
 
     Dim aude As Boolean '최근본문보다 최근 답글이 달렸거나 첨부사진을 올린경우. 포커스 최근본문로 
 
-    Dim audi As String '보내는사람
-    Dim audj As Byte() '사진이진데이타 최초로딩:내가변경한경우에만
+    Dim s보낸사람 As String '보내는사람
+    Dim b사진데이터 As Byte() '사진이진데이타 최초로딩:내가변경한경우에만
     Dim audk As Byte() '사진이진데이타 로딩 및 새로고침,: 사진변경체크용
 
 
@@ -40,7 +40,7 @@ Partial Public Class XMEMO_editNew
     Dim audu As String
     Dim audv As String
 
-    Dim audw As String '답글이 있는경우 최신답글txt
+    Dim s최신덧글제목 As String '답글이 있는경우 최신답글txt
 
     Dim audx As String
 
@@ -51,12 +51,12 @@ Partial Public Class XMEMO_editNew
     ''' </summary>
     Dim dt덧글갱신결과 As DataTable
 
-    Dim auea As String '본문 게시글 아이디 
-    Dim aueb As String '본문 게시글 IP번호
-    Dim auec As Integer '본문 게시글 순번
-    Dim aued As String '전체답변 문자
-    Dim auee As String '전체답변 보낸사람
-    Dim auef As String '전체답변 시간
+    Dim s내직전덧글 As String '본문 게시글 아이디 
+    Dim s직전덧글읽은사람 As String '본문 게시글 IP번호
+    Dim i내직전덧글키 As Integer '본문 게시글 순번
+    Dim s최근덧글 As String '전체답변 문자
+    Dim s최근덧글보낸사람 As String '전체답변 보낸사람
+    Dim s긴급메모 As String '전체답변 시간
 
 
     ''' <summary>
@@ -104,17 +104,17 @@ Partial Public Class XMEMO_editNew
             sRtf = util.NullToStr(row(""))
             audr = CStr(row(""))
             p선택된사용자 = util.NullToStr(row(""))
-            audi = CStr(row(""))
+            s보낸사람 = CStr(row(""))
             ' Characters 1-10 of the column are converted by util.CTOD and passed to util.YOIL.
             ' Characters 12-16 of the same column are placed before them in the caption.
             Me.Text = sWriter & "" & util.SUBS(CStr(row("")), 12, 5) & "" & util.SUBS(CStr(row("")), 1, 10) & "" & util.YOIL(util.CTOD(util.SUBS(CStr(row("")), 1, 10)), False) & ""
             ctm덧글_본문게시자.Text = sWriter & ""
             ctm덧글_본문게시자2.Text = util.SUBS(CStr(row("")), 1, 10) & "" & util.YOIL(util.CTOD(util.SUBS(CStr(row("")), 1, 10)), False) & "" & util.SUBS(CStr(row("")), 12, 5)
             sOption = CStr(row(""))
-            ' Character 1 of the option string sets the public checkbox. aucx keeps that loaded
+            ' Character 1 of the option string sets the public checkbox. is공개 keeps that loaded
             ' state, and red marks it checked.
             ck공개.Checked = util.BooIF(util.SUBS(sOption, 1, 1) = "", True, False)
-            aucx = ck공개.Checked
+            is공개 = ck공개.Checked
             If ck공개.Checked Then
                 ck공개.ForeColor = Color.Red
             Else
@@ -135,10 +135,10 @@ Partial Public Class XMEMO_editNew
             Try
                 ' A column that cannot be cast to Byte(), such as DBNull, lands in the Catch. Both
                 ' photo buffers are then cleared, so F사진표시 shows nothing and F사진열기 returns at once.
-                audj = CType(row(""), Byte())
+                b사진데이터 = CType(row(""), Byte())
                 auht()
             Catch ex As Exception
-                audj = Nothing
+                b사진데이터 = Nothing
                 audk = Nothing
             End Try
             F사진표시()
@@ -159,20 +159,20 @@ Partial Public Class XMEMO_editNew
     ''' fails, a message box is shown and nothing is launched.
     ''' </summary>
     Private Sub F사진열기()
-        If audj Is Nothing Then
+        If b사진데이터 Is Nothing Then
             Return
         End If
         Dim sFile As String
         Dim img As Image = Nothing
         Dim proc As Process
         Try
-            Using ms As New MemoryStream(audj, 0, audj.Length)
-                ms.Write(audj, 0, audj.Length)
+            Using ms As New MemoryStream(b사진데이터, 0, b사진데이터.Length)
+                ms.Write(b사진데이터, 0, b사진데이터.Length)
                 ms.Position = 0
                 img = Image.FromStream(ms, True)
             End Using
             sFile = config.XDIR & "" & autokey & ""
-            File.WriteAllBytes(sFile, audj)
+            File.WriteAllBytes(sFile, b사진데이터)
         Catch ex As Exception
             MsgBox(ex.Message)
             Return
@@ -194,8 +194,8 @@ Partial Public Class XMEMO_editNew
     ''' not disposed here.
     ''' </summary>
     Private Sub F사진표시()
-        If audj IsNot Nothing Then
-            Dim ms As New MemoryStream(audj)
+        If b사진데이터 IsNot Nothing Then
+            Dim ms As New MemoryStream(b사진데이터)
             pb사진보기.Image = Image.FromStream(ms)
         End If
     End Sub
@@ -247,13 +247,13 @@ Partial Public Class XMEMO_editNew
         sIP = ""
         sAll = ""
         sReplies = ""
-        auea = ""
-        aueb = ""
-        auec = 0
-        aued = ""
-        auee = ""
-        auef = ""
-        audw = ""
+        s내직전덧글 = ""
+        s직전덧글읽은사람 = ""
+        i내직전덧글키 = 0
+        s최근덧글 = ""
+        s최근덧글보낸사람 = ""
+        s긴급메모 = ""
+        s최신덧글제목 = ""
         sDate = ""
         sReaders = ""
         sPopup = ""
@@ -277,17 +277,17 @@ Partial Public Class XMEMO_editNew
                     sAll &= sDate
                 End If
                 nReply += 1
-                aued = CStr(row(""))
-                auee = CStr(row(""))
+                s최근덧글 = CStr(row(""))
+                s최근덧글보낸사람 = CStr(row(""))
                 sAll &= row("") & row("") & row("") & sReaders
                 sReplies &= row("") & row("") & row("")
                 auiq(dt덧글갱신결과.Rows(i), "", CStr(row("")), sReaders)
-                ' A reply from the current user stores its values in auea, aueb and auec. Any
+                ' A reply from the current user stores its values in s내직전덧글, s직전덧글읽은사람 and i내직전덧글키. Any
                 ' other reply updates the popup label, but only when the text differs.
                 If row("") = config.xID Then
-                    auea = util.STRT(CStr(row("")), "", "")
-                    aueb = sIP
-                    auec = CInt(row(""))
+                    s내직전덧글 = util.STRT(CStr(row("")), "", "")
+                    s직전덧글읽은사람 = sIP
+                    i내직전덧글키 = CInt(row(""))
                 Else
                     sPopup = "" & row("") & "" & row("")
                     If sPopup <> lb팝업메시지.Text Then
@@ -297,7 +297,7 @@ Partial Public Class XMEMO_editNew
                     ' saved key keeps the same notice from being picked up again on later
                     ' refreshes.
                     If row("") > config.svID최근긴급메모 AndAlso util.drLEFT(CStr(row("")), 1) = "" Then
-                        auef = "" & row("") & "" & row("")
+                        s긴급메모 = "" & row("") & "" & row("")
                         config.svID최근긴급메모 = CInt(row(""))
                     End If
                 End If
@@ -315,8 +315,8 @@ Partial Public Class XMEMO_editNew
                     End If
                 End If
             End If
-            If aued <> "" Then
-                audw = audi & "" & aued & "" & util.SUBS(CStr(row("")), 12, 5) & "" & util.SUBS(CStr(row("")), 1, 10) & "" & util.YOIL(util.CTOD(util.SUBS(CStr(row("")), 1, 10)), False) & ""
+            If s최근덧글 <> "" Then
+                s최신덧글제목 = s보낸사람 & "" & s최근덧글 & "" & util.SUBS(CStr(row("")), 12, 5) & "" & util.SUBS(CStr(row("")), 1, 10) & "" & util.YOIL(util.CTOD(util.SUBS(CStr(row("")), 1, 10)), False) & ""
             End If
             row = Nothing
         Next
@@ -331,7 +331,7 @@ Partial Public Class XMEMO_editNew
         End If
         ' Only the tail past the old reply text is searched. For example, if audu is 30 characters
         ' and sReplies is 45, the last 15 are checked.
-        If sReplies <> audu AndAlso auef <> "" Then
+        If sReplies <> audu AndAlso s긴급메모 <> "" Then
             sNew = util.drRIGHT(sReplies, sReplies.Length - audu.Length)
             If util.drAT("", sNew, False) > 0 Then
                 aucw = True
@@ -342,7 +342,7 @@ Partial Public Class XMEMO_editNew
         If Not (sReplies = audu) Or Not (sAll = audv) Then
             auix(bNoAlert, bFlag)
             If auei AndAlso Not bNoAlert Then
-                If auee <> config.xID AndAlso sReplies <> audu Then
+                If s최근덧글보낸사람 <> config.xID AndAlso sReplies <> audu Then
                     auda = True
                 End If
                 audb = True
@@ -395,10 +395,10 @@ Partial Public Class XMEMO_editNew
             End If
             tb발신문자.Focus()
         End If
-        ' The caption is replaced with audw only after the first load, and only when a reply
+        ' The caption is replaced with s최신덧글제목 only after the first load, and only when a reply
         ' exists.
-        If bNewReply And Not auct And Not (audw = "") Then
-            Text = audw
+        If bNewReply And Not auct And Not (s최신덧글제목 = "") Then
+            Text = s최신덧글제목
         End If
         is덧글갱신중 = False
     End Sub

@@ -11,8 +11,8 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' Refreshes the state of the comment (덧글) and body (본문) context menus from form fields and
     ''' stored settings. It counts the recipients in p선택된사용자 whose entries begin with "%" as
-    ''' excluded, and sets the visibility label from that count and from aucx. It enables
-    ''' last-comment deletion from auec and copies each 덧글 item's text, colour and check state onto
+    ''' excluded, and sets the visibility label from that count and from is공개. It enables
+    ''' last-comment deletion from i내직전덧글키 and copies each 덧글 item's text, colour and check state onto
     ''' its 본문 twin. It also reads the window width, notice-sound and 대화시각표시 settings, and picks the
     ''' user's own comment colour. ctxDownload_Opening calls it every time the menu opens, so the
     ''' menu is rebuilt on each open.
@@ -63,25 +63,25 @@ Partial Public Class XMEMO_editNew
             ctm덧글_공개사용자표시.ForeColor = Color.Red
 
         End If
-        ' When aucx is False this replaces the public or excluded text set above. The colour
+        ' When is공개 is False this replaces the public or excluded text set above. The colour
         ' chosen above is kept.
-        If aucx = False Then
+        If is공개 = False Then
             ctm덧글_공개사용자표시.Text = "수신자지정" '주인이 지정한 메세지
         End If
         ctm덧글_직전덧글삭제2.Visible = False
 
-        ' Deletion needs a positive auec, which is the key the delete handler removes. Both menu
+        ' Deletion needs a positive i내직전덧글키, which is the key the delete handler removes. Both menu
         ' items share the same enabled state.
-        ctm덧글_직전덧글삭제.Enabled = auec > 0
+        ctm덧글_직전덧글삭제.Enabled = i내직전덧글키 > 0
 
         ctm덧글_직전덧글삭제2.Enabled = ctm덧글_직전덧글삭제.Enabled
 
 
-        If auec > 0 Then
+        If i내직전덧글키 > 0 Then
             ctm덧글_직전덧글삭제2.Visible = True
 
             ctm덧글_직전덧글삭제.Text = "직전 덧글삭제"
-            ctm덧글_직전덧글삭제2.Text = drLEFT(auea, 20)
+            ctm덧글_직전덧글삭제2.Text = drLEFT(s내직전덧글, 20)
         Else
             ctm덧글_직전덧글삭제.Text = "직전 덧글삭제"
         End If
@@ -101,11 +101,11 @@ Partial Public Class XMEMO_editNew
         ctm본문_공개사용자표시2.Visible = CType(remain > 0, Boolean)
 
 
-        ctm본문_공개사용자표시.Enabled = aucx
-        ctm본문_공개사용자표시2.Enabled = aucx
+        ctm본문_공개사용자표시.Enabled = is공개
+        ctm본문_공개사용자표시2.Enabled = is공개
 
-        ctm덧글_공개사용자표시.Enabled = aucx
-        ctm덧글_공개사용자표시2.Enabled = aucx
+        ctm덧글_공개사용자표시.Enabled = is공개
+        ctm덧글_공개사용자표시2.Enabled = is공개
 
         ctm본문보기.Enabled = auct = False
 
@@ -172,18 +172,18 @@ Partial Public Class XMEMO_editNew
         ' or any other value leaves it unchecked.
         If 간단모드 Then ctm덧글_대화시각표시.Checked = True Else ctm덧글_대화시각표시.Checked = False
 
-        ' aueg and aueh are read as parallel arrays: the user's index in aueg picks the colour in
-        ' aueh. A user not in aueg gets the body text colour.
-        i = Array.IndexOf(aueg, config.xID)
+        ' a덧글사용자 and a덧글색상 are read as parallel arrays: the user's index in a덧글사용자 picks the colour in
+        ' a덧글색상. A user not in a덧글사용자 gets the body text colour.
+        i = Array.IndexOf(a덧글사용자, config.xID)
 
         If i > -1 Then
-            ctm내덧글색상.ForeColor = aueh(i)
+            ctm내덧글색상.ForeColor = a덧글색상(i)
         Else
             ctm내덧글색상.ForeColor = tb본문.ForeColor
         End If
 
         Dim 직전덧글읽은사람 As String
-        직전덧글읽은사람 = aueb.Trim
+        직전덧글읽은사람 = s직전덧글읽은사람.Trim
 
         직전덧글읽은사람 = STRT(직전덧글읽은사람, "|", "")
 
@@ -200,8 +200,8 @@ Partial Public Class XMEMO_editNew
         ctm직전덧글읽은사용자.Enabled = 직전덧글읽은사람.Trim <> ""
         ctm직전덧글읽은사용자2.Enabled = 직전덧글읽은사람.Trim <> ""
 
-        ' The chat-window item shows only for a saved memo (autokey > 0) when aucx is True.
-        ctm대화창보기.Visible = CType(autokey > 0 And aucx = True, Boolean)
+        ' The chat-window item shows only for a saved memo (autokey > 0) when is공개 is True.
+        ctm대화창보기.Visible = CType(autokey > 0 And is공개 = True, Boolean)
 
     End Sub
 
@@ -265,14 +265,14 @@ Partial Public Class XMEMO_editNew
                 ' notice object is not kept.
                 If cfgRead("SendMemoNoticeWindowActivate", "", "") = "yes" Then
                     '-- 알림창이 활성화되도록 한다.
-                    Dim t As New clsTaskBarObj("", aued, auee, 5000, Me)
+                    Dim t As New clsTaskBarObj("", s최근덧글, s최근덧글보낸사람, 5000, Me)
                 End If
             End If
 
 
             If aucw Then '콜백 타이머 약속
                 aucw = False
-                Dim t As New clsTaskBarObj("", "정보", auef, 3600000, Me)
+                Dim t As New clsTaskBarObj("", "정보", s긴급메모, 3600000, Me)
             End If
 
             '최초팝업
@@ -600,8 +600,8 @@ Partial Public Class XMEMO_editNew
     End Sub
 
     Private Sub ctm덧글_직전덧글삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctm덧글_직전덧글삭제.Click, ctm덧글_직전덧글삭제2.Click
-        ' The confirmation shows auea, the text of the comment about to be deleted.
-        If MsgBox(auea & vbCrLf + vbCrLf + "위의 문장을 지웁니다. 계속하시겠습니까?", MsgBoxStyle.YesNo, "덧글을 지웁니다.") = MsgBoxResult.No Then Exit Sub
+        ' The confirmation shows s내직전덧글, the text of the comment about to be deleted.
+        If MsgBox(s내직전덧글 & vbCrLf + vbCrLf + "위의 문장을 지웁니다. 계속하시겠습니까?", MsgBoxStyle.YesNo, "덧글을 지웁니다.") = MsgBoxResult.No Then Exit Sub
 
         Dim db As OleDbConnection = New OleDbConnection(config.ConnStr)
 
@@ -610,8 +610,8 @@ Partial Public Class XMEMO_editNew
         Dim cmd As OleDbCommand
         cmd = db.CreateCommand
 
-        ' Only the row whose key is auec is removed; the menu item is enabled only when auec > 0.
-        cmd.CommandText = "delete * from 싸이트Memo where autokey=" & auec
+        ' Only the row whose key is i내직전덧글키 is removed; the menu item is enabled only when i내직전덧글키 > 0.
+        cmd.CommandText = "delete * from 싸이트Memo where autokey=" & i내직전덧글키
 
 
         cmd.ExecuteNonQuery()

@@ -135,12 +135,12 @@ Partial Public Class XMEMO_editNew
 				' while the plain text is still saved.
 				tcmd.Parameters.Add("@옵션기초문자열", OleDb.OleDbType.VarChar, 4000).Value = util.StrIF(tb본문.Rtf.Length > 4000, "", tb본문.Rtf)
 				tcmd.Parameters.Add("@대화상대자", OleDb.OleDbType.VarChar, 4000).Value = p선택된사용자
-				tcmd.Parameters.Add("@기초문자열_이미지", OleDb.OleDbType.VarBinary).Value = audj
+				tcmd.Parameters.Add("@기초문자열_이미지", OleDb.OleDbType.VarBinary).Value = b사진데이터
 				tcmd.Parameters.Add("@옵션기초문자열_이미지", OleDb.OleDbType.VarBinary).Value = audk
 
 				' On ACCESS with no image data, both image columns get a single zero byte, even if
 				' audk holds data.
-				If XDB = "ACCESS" AndAlso audj Is Nothing Then
+				If XDB = "ACCESS" AndAlso b사진데이터 Is Nothing Then
 					Dim nodata As Byte() = New Byte(0) {}
 					nodata(0) = 0
 					tcmd.Parameters("@기초문자열_이미지").Value = nodata
@@ -170,10 +170,10 @@ Partial Public Class XMEMO_editNew
 				tcmd.Parameters.Add("@옵션기초문자열", OleDb.OleDbType.VarChar, 4000).Value = util.StrIF(tb본문.Rtf.Length > 4000, "", tb본문.Rtf)
 				tcmd.Parameters.Add("@대화상대자", OleDb.OleDbType.VarChar, 4000).Value = p선택된사용자
 				tcmd.Parameters.Add("@PArkey", OleDb.OleDbType.Integer).Value = 0
-				tcmd.Parameters.Add("@기초문자열_이미지", OleDb.OleDbType.VarBinary).Value = audj
+				tcmd.Parameters.Add("@기초문자열_이미지", OleDb.OleDbType.VarBinary).Value = b사진데이터
 				tcmd.Parameters.Add("@옵션기초문자열_이미지", OleDb.OleDbType.VarBinary).Value = audk
 
-				If XDB = "ACCESS" AndAlso audj Is Nothing Then
+				If XDB = "ACCESS" AndAlso b사진데이터 Is Nothing Then
 					Dim nodata As Byte() = New Byte(0) {}
 					nodata(0) = 0
 					tcmd.Parameters("@기초문자열_이미지").Value = nodata
@@ -228,8 +228,8 @@ Partial Public Class XMEMO_editNew
 
 		' Caches the title, author and public flag for later use by this form.
 		audx = Me.Text
-		audi = xID
-		aucx = ck공개.Checked
+		s보낸사람 = xID
+		is공개 = ck공개.Checked
 
 		' Re-lays out the panes, sets whether the body can be edited, rebuilds the list and sets
 		' the shared refresh flag.
@@ -268,10 +268,10 @@ Partial Public Class XMEMO_editNew
 	End Sub
 
 	Private Sub ctm직전덧글읽은사용자_Click(sender As System.Object, e As System.EventArgs) Handles ctm직전덧글읽은사용자.Click, ctm직전덧글읽은사용자2.Click
-		If aueb.Trim() <> "" Then
+		If s직전덧글읽은사람.Trim() <> "" Then
 			' Removes every "/" and then drops the final character before showing the text, so
 			' "a/b;" is shown as "ab".
-			Dim ts읽은사용자 As String = util.STRT(aueb, "/", "")
+			Dim ts읽은사용자 As String = util.STRT(s직전덧글읽은사람, "/", "")
 			ts읽은사용자 = util.SUBS(ts읽은사용자, 1, ts읽은사용자.Length - 1)
 			MsgBox(ts읽은사용자, MsgBoxStyle.Information, "X STAR")
 		End If
