@@ -99,9 +99,9 @@ Partial Public Class XCARD
             ' card number field so the user can fix it.
             If (rd매입.Checked AndAlso ((tb사업번호.Text.Trim = "") Or (tb카드번호.Text.Trim = ""))) Then MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3784802)) : tb카드번호.Focus() : Exit Sub
             If drVAL(tb승인금액.Text) = 0 Then MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3784872)) : tb승인금액.Focus() : Exit Sub
-            ' atoq must be non-zero, meaning a trading partner has been chosen, because it is
+            ' i선택거래처코드 must be non-zero, meaning a trading partner has been chosen, because it is
             ' passed to the terminal as p판매처.
-            If atoq = 0 Then MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3784896)) : tb거래처.Focus() : Exit Sub
+            If i선택거래처코드 = 0 Then MsgBox(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3784896)) : tb거래처.Focus() : Exit Sub
 
             ' Blanking the approval time and number makes the request a fresh approval rather than
             ' a reference to an earlier one.
@@ -289,7 +289,7 @@ Partial Public Class XCARD
         If Not enOkNhWuVuCNOPbMVj.e6EgGHlmH(20324) Then
             terminal = New C카드단말기
             With terminal
-                .mDate = mDate : .mJunNo = mJunNo : .p판매처 = atoq : .p판매처Name = tb거래처.Text : .InWorkKind = InWorkKind
+                .mDate = mDate : .mJunNo = mJunNo : .p판매처 = i선택거래처코드 : .p판매처Name = tb거래처.Text : .InWorkKind = InWorkKind
                 .f전표 = f전표 : .Fps가상전표 = Fps전표
                 .al미니프린터_인쇄정보 = al미니프린터_인쇄정보
                 .gum수정전 = gum수정전 : .vat수정전 = vat수정전

@@ -11,7 +11,7 @@ Partial Public Class XCARD
 	''' then closes the form immediately.
 	''' </summary>
 	Dim is바로닫기 As Boolean
-	Dim atoq As Integer
+	Dim i선택거래처코드 As Integer
 	Dim atos As String
 	''' <summary>
 	''' Name of the partner field read into the card number box after a partner is picked. While
@@ -313,20 +313,20 @@ Partial Public Class XCARD
 
     Private Sub bt거래처_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bt거래처.Click
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        atoq = 0
+        i선택거래처코드 = 0
         ' G_EDIT returns the partner code in element 0 and its name in element 1. CDbl requires
         ' element 0 to be numeric, and a value of 0 or less clears the partner fields.
         Dim returnStrings As String() = G_EDIT(0, "", False, atpd, False, False)
         atpd = True
         If CDbl(returnStrings(0)) > 0 Then
-            atoq = CInt(returnStrings(0))
+            i선택거래처코드 = CInt(returnStrings(0))
             atos = returnStrings(1)
             tb거래처.Text = returnStrings(1)
             ' The business number, and the card number when a field name is set, are read with the
             ' chosen partner code.
-            tb사업번호.Text = DBUtil.GuraeRead("jaNUMB", atoq, False, False)
+            tb사업번호.Text = DBUtil.GuraeRead("jaNUMB", i선택거래처코드, False, False)
             If atou <> "" Then
-                tb카드번호.Text = DBUtil.GuraeRead(atou, atoq, False, False)
+                tb카드번호.Text = DBUtil.GuraeRead(atou, i선택거래처코드, False, False)
             End If
         Else
             atos = ""
