@@ -271,9 +271,9 @@ Partial Public Class WONJANG
                         End If
                     Next
 
-                    ' asdj and asdk are read into the line right after this call, so F원가마진계산 must run
+                    ' d마진 and d마진율 are read into the line right after this call, so F원가마진계산 must run
                     ' before ED_LINE is built.
-                    F원가마진계산(ascf, s전표, i순번, i계정, QQIN_PART, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, True)
+                    F원가마진계산(ascf, s전표, i순번, i계정, QQIN_PART, d행수량, d행단가, arwh, arwk, d원가, d마진, d마진율, True)
 
                     ' The order of the pieces here fixes the token positions read back after the
                     ' split. Tokens 1 to 3 form the group key, token 7 is summed, and tokens 5, 6
@@ -297,8 +297,8 @@ Partial Public Class WONJANG
                         TRA(CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621418))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621432), -1, -1) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621438) &
                         TRG(CDec(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621446)) + .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621456))), config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621472)) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621478) &
                         ased & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621486) &
-                        TRG(asdj, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621494)) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621500) &
-                        TRA(asdk, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621508), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621524), -1, -1) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621530) &
+                        TRG(d마진, config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621494)) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621500) &
+                        TRA(d마진율, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621508), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621524), -1, -1) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621530) &
                         ED_VAL1 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621538) &
                         ED_VAL2 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621546) &
                         ED_VAL3 & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3621554) &

@@ -47,9 +47,9 @@ Partial Public Class WONJANG
                 Case ""
                     frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = CStr(i계정)
                 Case ""
-                    ' The case above writes i계정 unchanged, while this one passes i계정 and asdg to
+                    ' The case above writes i계정 unchanged, while this one passes i계정 and d출력수량 to
                     ' MainUt.KSTR2 and writes its result.
-                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = MainUt.KSTR2(i계정, asdg)
+                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = MainUt.KSTR2(i계정, d출력수량)
                 Case ""
                     frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = asdz
                 Case ""
@@ -81,7 +81,7 @@ Partial Public Class WONJANG
                     ' in x특수목적_비품목코드, rd건별처리 unchecked and cfg숫자 nonzero, so nothing is written by
                     ' this If.
                     If i품목 > 0 And (rd건별처리.Checked Or util.cfg숫자("", "", "") = 0 Or Array.IndexOf(config.x특수목적_비품목코드, i품목) = -1) Then
-                        frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(asdg, config.xxPICEA, "", -1, -1)
+                        frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(d출력수량, config.xxPICEA, "", -1, -1)
                     End If
                     ' This fallback applies only when i품목 is 0, ck외부파일작성용 is checked and d행수량 is
                     ' positive. It cannot overlap the If above, which needs i품목 > 0. A negative
@@ -92,11 +92,11 @@ Partial Public Class WONJANG
                 Case ""
                     frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(asdh, config.xxPIC박스, "", -1, -1)
                 Case ""
-                    ' This follows the same split as the asdg case: asdi with xxPICPR when i품목 >
+                    ' This follows the same split as the d출력수량 case: d출력단가 with xxPICPR when i품목 >
                     ' 0, otherwise d행단가 under the same external-file condition. There is no
                     ' special-code test here.
                     If i품목 > 0 Then
-                        frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(asdi, config.xxPICPR, "", -1, -1)
+                        frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(d출력단가, config.xxPICPR, "", -1, -1)
                     End If
                     If i품목 = 0 AndAlso ck외부파일작성용.Checked AndAlso d행단가 > 0 Then
                         frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(d행단가, "", "", -1, -1)
@@ -231,11 +231,11 @@ Partial Public Class WONJANG
                 Case ""
                     frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = CStr(arxf(index))
                 Case ""
-                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(asdn, config.xxPICPR, "", -1, -1)
+                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(d원가, config.xxPICPR, "", -1, -1)
                 Case ""
-                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRG(asdj, config.xxPICGUM, "")
+                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRG(d마진, config.xxPICGUM, "")
                 Case ""
-                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(asdk, "", "", -1, -1)
+                    frm출력.fpS.Cells(row, frm출력.pos(fieldName, True)).Text = util.TRA(d마진율, "", "", -1, -1)
                 Case ""
                     ' util.drVAL turns the string form of arxs(index) into a number, which is
                     ' multiplied by d행수량 and written with CStr, unformatted. For example, 2.5

@@ -160,13 +160,13 @@ Partial Public Class WONJANG
                         found1 = True
                     End If : If found2 And found1 Then Exit For
                 Next
-                ' asdj and asdk, passed to F원가마진계산 here, are formatted into the record built next.
-                F원가마진계산(ascf, s전표, i순번, i계정, ECod, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, True)
+                ' d마진 and d마진율, passed to F원가마진계산 here, are formatted into the record built next.
+                F원가마진계산(ascf, s전표, i순번, i계정, ECod, d행수량, d행단가, arwh, arwk, d원가, d마진, d마진율, True)
 
                 ' The fields are split back by index. Field 0 is a space-joined sort prefix.
                 ' Fields 1 to 3 are the name, color and code. Field 5 is SiCust, 6 is pc運, 7 is
                 ' pc仲, 8 is asef, 19 is the quantity and 20 is durl, giving 21 fields in total.
-                strL = row("dd加") & " " & row("yyyy月dd") & " " & row("예码") & " " & SiCust & Chr(21) & row("예名") & Chr(21) & row("예色") & Chr(21) & row("예코드") & Chr(21) & " " & Chr(21) & SiCust & Chr(21) & row("pc運") & Chr(21) & row("pc仲") & Chr(21) & asef & Chr(21) & aseg & Chr(21) & asee & Chr(21) & TRA(row("pc計"), config.xxPICPR, " ") & Chr(21) & TRG(row("pc本") + row("pc工"), config.xxPICGUM, " ") & Chr(21) & ased & Chr(21) & TRG(asdj, config.xxPICGUM, " ") & Chr(21) & TRA(asdk, "#,##0", " ") & Chr(21) & 일자 & Chr(21) & 고객 & Chr(21) & 전표출력 & Chr(21) & 수량 & Chr(21) & row("durl")
+                strL = row("dd加") & " " & row("yyyy月dd") & " " & row("예码") & " " & SiCust & Chr(21) & row("예名") & Chr(21) & row("예色") & Chr(21) & row("예코드") & Chr(21) & " " & Chr(21) & SiCust & Chr(21) & row("pc運") & Chr(21) & row("pc仲") & Chr(21) & asef & Chr(21) & aseg & Chr(21) & asee & Chr(21) & TRA(row("pc計"), config.xxPICPR, " ") & Chr(21) & TRG(row("pc本") + row("pc工"), config.xxPICGUM, " ") & Chr(21) & ased & Chr(21) & TRG(d마진, config.xxPICGUM, " ") & Chr(21) & TRA(d마진율, "#,##0", " ") & Chr(21) & 일자 & Chr(21) & 고객 & Chr(21) & 전표출력 & Chr(21) & 수량 & Chr(21) & row("durl")
                 arr2.Add(strL)
             End If : row = Nothing
         Next

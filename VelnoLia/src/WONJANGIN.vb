@@ -30,7 +30,7 @@ Partial Public Class WONJANG
     Private asac As ArrayList
     Private asay As Integer
     ''' <summary>
-    ''' asbf, asbm and asbt are running totals. Every row adds asdj to all three and nothing here
+    ''' asbf, asbm and asbt are running totals. Every row adds d마진 to all three and nothing here
     ''' resets them, so they keep growing across rows.
     ''' </summary>
     Private asbf As Decimal
@@ -40,16 +40,16 @@ Partial Public Class WONJANG
     Private i현재행 As Integer
     Private ascf As CDatePrice
     ''' <summary>
-    ''' asdg to asdt are the figures of the line being printed. Most are set again on every call,
+    ''' d출력수량 to asdt are the figures of the line being printed. Most are set again on every call,
     ''' but asdl and asdm are only ever set to 7 here and otherwise keep their earlier values.
     ''' </summary>
-    Private asdg As Decimal
-    Private asdi As Decimal
-    Private asdj As Decimal
-    Private asdk As Decimal
+    Private d출력수량 As Decimal
+    Private d출력단가 As Decimal
+    Private d마진 As Decimal
+    Private d마진율 As Decimal
     Private asdl As Decimal
     Private asdm As Decimal
-    Private asdn As Decimal
+    Private d원가 As Decimal
     Private asdo As Decimal
     Private asdp As Decimal
     Private asdq As Decimal
@@ -190,12 +190,12 @@ Partial Public Class WONJANG
             Next
         End If
 
-        ' asdj from this call is added to the three running totals for the row. The merge loop
+        ' d마진 from this call is added to the three running totals for the row. The merge loop
         ' below calls F원가마진계산 again for each row it takes in.
-        F원가마진계산(ascf, s전표, i순번, i계정, i품목, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, False)
-        asbt += asdj
-        asbm += asdj
-        asbf += asdj
+        F원가마진계산(ascf, s전표, i순번, i계정, i품목, d행수량, d행단가, arwh, arwk, d원가, d마진, d마진율, False)
+        asbt += d마진
+        asbm += d마진
+        asbf += d마진
 
         ' i거래처A above zero uses the stored text from aryv. If that is empty, it builds a
         ' price-change note, for example i거래처A 1200 gives " 단가변경 : 1200원", except for kinds 10, 15
@@ -243,9 +243,9 @@ Partial Public Class WONJANG
 
         ' These are the default line figures. asdp is the absolute amount and asdr is the amount
         ' plus arwi, so arwh -500 and arwi 50 give asdo -500, asdp 500 and asdr -450.
-        asdg = d행수량
+        d출력수량 = d행수량
         asdh = arwf
-        asdi = d행단가
+        d출력단가 = d행단가
         asdo = arwh
         asdp = util.ABS(arwh)
         asdq = arwi
@@ -260,8 +260,8 @@ Partial Public Class WONJANG
 
         ' For kinds 5, 6 and 9 the quantity and d행단가 columns are zeroed before F합계누적.
         If i계정 = 5 Or i계정 = 6 Or i계정 = 9 Then
-            asdg = 0
-            asdi = 0
+            d출력수량 = 0
+            d출력단가 = 0
             F합계누적()
         ElseIf i계정 = 7 Or i계정 = 8 Or asay = -4 Then
 
@@ -305,18 +305,18 @@ Partial Public Class WONJANG
             End If
 
             ' Every branch of this group zeroes the quantity and d행단가 columns and then calls F합계누적.
-            asdg = 0
-            asdi = 0
+            d출력수량 = 0
+            d출력단가 = 0
             F합계누적()
         Else
             If util.ASCAN(New Integer() {11, 12, 28, 31}, i계정) > -1 Then
                 asdz = "" & util.TRIM(CStr(arzc(i현재행))) & ""
-                asdg = 0
-                asdi = 0
+                d출력수량 = 0
+                d출력단가 = 0
                 F합계누적()
             ElseIf util.ASCAN(New Integer() {29}, i계정) > -1 Then
-                asdg = 0
-                asdi = 0
+                d출력수량 = 0
+                d출력단가 = 0
                 ' d행수량 is used as an index into config.GURARR only from 1 up to its last index;
                 ' otherwise the raw number is printed.
                 If d행수량 <= 0 Or d행수량 >= config.GURARR.Length Then
@@ -326,8 +326,8 @@ Partial Public Class WONJANG
                 End If
                 F합계누적()
             ElseIf util.ASCAN(New Integer() {30}, i계정) > -1 Then
-                asdg = 0
-                asdi = 0
+                d출력수량 = 0
+                d출력단가 = 0
                 If d행단가 <= 0 Or d행단가 >= config.GURARR.Length Then
                     asdz = "" & util.PSTR(d행단가) & ""
                 Else
@@ -367,7 +367,7 @@ Partial Public Class WONJANG
                     nArwa0 = i거래처A
                     nArwb0 = i거래처B
                     nCnt = 0
-                    asdg = 0
+                    d출력수량 = 0
                     asdo = 0
                     asdp = 0
                     asdq = 0
@@ -390,7 +390,7 @@ Partial Public Class WONJANG
                         ' The quantity is added unless the 여비 setting is non-zero and i품목 is in
                         ' config.x특수목적_비품목코드.
                         If util.cfg숫자("Account", "여비", "") = 0 Or Array.IndexOf(config.x특수목적_비품목코드, i품목) = -1 Then
-                            asdg = asdg + d행수량
+                            d출력수량 = d출력수량 + d행수량
                         End If
 
                         asdo = asdo + arwh
@@ -406,12 +406,12 @@ Partial Public Class WONJANG
                         asds = asds + asac(i현재행) * d행수량
                         asdt = asdt + arzw(i현재행) * d행수량
 
-                        F원가마진계산(ascf, s전표, i순번, i계정, i품목, d행수량, d행단가, arwh, arwk, asdn, asdj, asdk, False)
-                        nSumReqAmt = nSumReqAmt + asdj
+                        F원가마진계산(ascf, s전표, i순번, i계정, i품목, d행수량, d행단가, arwh, arwk, d원가, d마진, d마진율, False)
+                        nSumReqAmt = nSumReqAmt + d마진
                         If nCnt > 1 Then
-                            asbt = asbt + asdj
-                            asbm = asbm + asdj
-                            asbf = asbf + asdj
+                            asbt = asbt + d마진
+                            asbm = asbm + d마진
+                            asbf = asbf + d마진
                         End If
                         F합계누적()
                         ' When the next row is past the end or any key differs, i현재행 goes back to
@@ -432,13 +432,13 @@ Partial Public Class WONJANG
                         End If
                     Loop
 
-                    ' asdj becomes the merged sum and asdk its percentage of the absolute total,
+                    ' d마진 becomes the merged sum and d마진율 its percentage of the absolute total,
                     ' so 50 of 1000 gives 5; a zero total gives 0 and avoids dividing by zero.
-                    asdj = nSumReqAmt
+                    d마진 = nSumReqAmt
                     If asdp = 0 Then
-                        asdk = 0
+                        d마진율 = 0
                     Else
-                        asdk = asdj / asdp * 100
+                        d마진율 = d마진 / asdp * 100
                     End If
 
                     ' Three merged rows, for example, append "2건 합산".
