@@ -7,7 +7,7 @@ Partial Public Class XVATedit
     ''' Scratch values for one grid row in avud's loop; after the loop they hold the last row's
     ''' amounts.
     ''' </summary>
-    Dim avsa, avsc, avsd, avse As Decimal
+    Dim d수량, d단가, d공급가, d세액 As Decimal
     ''' <summary>
     ''' Reset to False by Enter in tb거래처 just before bt거래처_Click is called.
     ''' </summary>
@@ -129,8 +129,8 @@ Partial Public Class XVATedit
         cmd.Parameters("@V3").Value = oFps.Cells(10, 0).Text
         cmd.Parameters("@frontdate").Value = DBNull.Value
         cmd.Parameters("@k6_jaesaju").Value = DBNull.Value
-        ' 구분 picks the customer code: mCust for "세금계산서", avrl otherwise.
-        cmd.Parameters("@Scode").Value = IntIF(구분 = "세금계산서", mCust, avrl)
+        ' 구분 picks the customer code: mCust for "세금계산서", i거래처코드 otherwise.
+        cmd.Parameters("@Scode").Value = IntIF(구분 = "세금계산서", mCust, i거래처코드)
         cmd.Parameters("@Rcode").Value = WORK
         cmd.Parameters("@k7").Value = avtd
         cmd.Parameters("@k8").Value = avte
@@ -198,13 +198,13 @@ Partial Public Class XVATedit
         ' Item 순번 reads grid row 13 + 순번 - 1, so item 1 is row 13 and item 4 is row 16.
         For 순번 = 1 To 4
             날짜 = oFps.Cells(13 + 순번 - 1, 0).Text + oFps.Cells(13 + 순번 - 1, 1).Text 'DATE
-            avsa = drVAL(oFps.Cells(13 + 순번 - 1, avsy).Text, True)
-            avsc = drVAL(oFps.Cells(13 + 순번 - 1, avsz).Text, True)
-            avsd = drVAL(oFps.Cells(13 + 순번 - 1, avta).Text, True)
-            avse = drVAL(oFps.Cells(13 + 순번 - 1, avtb).Text, True)
+            d수량 = drVAL(oFps.Cells(13 + 순번 - 1, i수량열).Text, True)
+            d단가 = drVAL(oFps.Cells(13 + 순번 - 1, i단가열).Text, True)
+            d공급가 = drVAL(oFps.Cells(13 + 순번 - 1, i공급가열).Text, True)
+            d세액 = drVAL(oFps.Cells(13 + 순번 - 1, i세액열).Text, True)
             ' A row counts as filled when its date text is non-blank or any of its four amounts is
             ' nonzero; an empty row stores an empty k9seq.
-            If 날짜.Trim <> "" Or avsa <> 0 Or avsc <> 0 Or avsd <> 0 Or avse <> 0 Then
+            If 날짜.Trim <> "" Or d수량 <> 0 Or d단가 <> 0 Or d공급가 <> 0 Or d세액 <> 0 Then
                 ' Dates are converted for every tax invoice, and for other types only when the
                 ' omit-date box is unchecked.
                 If 구분 = "세금계산서" Or ck작성일자생략.Checked = False Then
@@ -221,10 +221,10 @@ Partial Public Class XVATedit
             End If
             cmd.Parameters("@v24" & PSTR(순번)).Value = oFps.Cells(13 + 순번 - 1, 2).Text
             cmd.Parameters("@v26" & PSTR(순번)).Value = oFps.Cells(13 + 순번 - 1, 8).Text
-            cmd.Parameters("@k12" & PSTR(순번)).Value = avsa
-            cmd.Parameters("@k14" & PSTR(순번)).Value = avsc
-            cmd.Parameters("@j9" & PSTR(순번)).Value = avsd
-            cmd.Parameters("@k13" & PSTR(순번)).Value = avse
+            cmd.Parameters("@k12" & PSTR(순번)).Value = d수량
+            cmd.Parameters("@k14" & PSTR(순번)).Value = d단가
+            cmd.Parameters("@j9" & PSTR(순번)).Value = d공급가
+            cmd.Parameters("@k13" & PSTR(순번)).Value = d세액
             cmd.Parameters("@k15" & PSTR(순번)).Value = oFps.Cells(13 + 순번 - 1, 30).Text
         Next 순번
         ' Totals from row 18, columns 5, 10, 15 and 20.

@@ -46,54 +46,54 @@ Partial Public Class XVATedit
         If AR >= 13 And AR <= 16 Then
             ' All four values are read before the Select, so each case sees the row's current
             ' text, including the cell just edited.
-            avsa = drVAL(oFps.Cells(AR, avsy).Text)
-            avsc = drVAL(oFps.Cells(AR, avsz).Text)
-            avsd = drVAL(oFps.Cells(AR, avta).Text)
-            avse = drVAL(oFps.Cells(AR, avtb).Text)
+            d수량 = drVAL(oFps.Cells(AR, i수량열).Text)
+            d단가 = drVAL(oFps.Cells(AR, i단가열).Text)
+            d공급가 = drVAL(oFps.Cells(AR, i공급가열).Text)
+            d세액 = drVAL(oFps.Cells(AR, i세액열).Text)
 
             Select Case AC
-                Case avsw : oFps.SetActiveCell(AR, avsx)
-                Case avsx : oFps.SetActiveCell(AR, avsy)
-                ' Leaving avsy with avsa 3 and avsc 1500 rewrites the avta cell as 4500.
-                Case avsy
-                    oFps.Cells(AR, avsy).Text = TRA(avsa, xxPICEA)
-                    oFps.Cells(AR, avta).Text = TRA(avsa * avsc, xxPICGUM)
+                Case i품목열 : oFps.SetActiveCell(AR, i규격열)
+                Case i규격열 : oFps.SetActiveCell(AR, i수량열)
+                ' Leaving i수량열 with d수량 3 and d단가 1500 rewrites the i공급가열 cell as 4500.
+                Case i수량열
+                    oFps.Cells(AR, i수량열).Text = TRA(d수량, xxPICEA)
+                    oFps.Cells(AR, i공급가열).Text = TRA(d수량 * d단가, xxPICGUM)
 
-                    oFps.SetActiveCell(AR, avsz)
-                Case avsz
-                    oFps.Cells(AR, avsz).Text = TRA(avsc, xxPICPR)
-                    oFps.Cells(AR, avta).Text = TRA(avsa * avsc, xxPICGUM)
-                    oFps.SetActiveCell(AR, avta)
-                Case avta
-                    oFps.Cells(AR, avta).Text = TRA(avsd, xxPICGUM)
+                    oFps.SetActiveCell(AR, i단가열)
+                Case i단가열
+                    oFps.Cells(AR, i단가열).Text = TRA(d단가, xxPICPR)
+                    oFps.Cells(AR, i공급가열).Text = TRA(d수량 * d단가, xxPICGUM)
+                    oFps.SetActiveCell(AR, i공급가열)
+                Case i공급가열
+                    oFps.Cells(AR, i공급가열).Text = TRA(d공급가, xxPICGUM)
                     Dim v2, v3 As Decimal
 
-                    ' Splitting example: avsd 11000 gives v2 = ROUND(11000 / 1.1, 0) = 10000 and
-                    ' v3 = 1000, so avta shows 10000 and avtb shows 1000.
+                    ' Splitting example: d공급가 11000 gives v2 = ROUND(11000 / 1.1, 0) = 10000 and
+                    ' v3 = 1000, so i공급가열 shows 10000 and i세액열 shows 1000.
                     If rd비과세.Checked And ck비과세나누기.Checked Then
-                        v2 = ROUND(avsd / 1.1, 0)
-                        v3 = avsd - v2
-                        oFps.Cells(AR, avta).Text = TRA(v2, xxPICGUM)
-                        oFps.Cells(AR, avtb).Text = TRA(v3, xxPICGUM)
-                    ElseIf avse = 0 And (rd면세.Checked = False And rd영세.Checked = False) And svFBUGA > 0 Then
-                        oFps.Cells(AR, avtb).Text = TRA(avsd * svFBUGA, xxPICGUM)
+                        v2 = ROUND(d공급가 / 1.1, 0)
+                        v3 = d공급가 - v2
+                        oFps.Cells(AR, i공급가열).Text = TRA(v2, xxPICGUM)
+                        oFps.Cells(AR, i세액열).Text = TRA(v3, xxPICGUM)
+                    ElseIf d세액 = 0 And (rd면세.Checked = False And rd영세.Checked = False) And svFBUGA > 0 Then
+                        oFps.Cells(AR, i세액열).Text = TRA(d공급가 * svFBUGA, xxPICGUM)
                     End If
-                    oFps.SetActiveCell(AR, avtb)
-                Case avtb
+                    oFps.SetActiveCell(AR, i세액열)
+                Case i세액열
                     ' A value outside -1 to 1 counts as an amount and is only reformatted. A value
-                    ' inside that range counts as a rate of avsd: 0.1 on 20000 gives 2000, and
-                    ' exactly 1 copies avsd.
-                    If avse > 1 Or avse < -1 Then
-                        oFps.Cells(AR, avtb).Text = TRA(avse, xxPICGUM)
+                    ' inside that range counts as a rate of d공급가: 0.1 on 20000 gives 2000, and
+                    ' exactly 1 copies d공급가.
+                    If d세액 > 1 Or d세액 < -1 Then
+                        oFps.Cells(AR, i세액열).Text = TRA(d세액, xxPICGUM)
                     Else
-                        oFps.Cells(AR, avtb).Text = TRA(avsd * avse, xxPICGUM)
+                        oFps.Cells(AR, i세액열).Text = TRA(d공급가 * d세액, xxPICGUM)
                     End If
-                    oFps.SetActiveCell(AR, avtc)
-                Case avtc
+                    oFps.SetActiveCell(AR, i비고열)
+                Case i비고열
                     ' From the last column, rows 13 to 15 go to the next row's first column,
                     ' while row 16 jumps to cell (20, 5).
                     If AR >= 13 And AR <= 15 Then
-                        oFps.SetActiveCell(AR + 1, avsw)
+                        oFps.SetActiveCell(AR + 1, i품목열)
                     Else
                         oFps.SetActiveCell(20, 5)
                     End If
@@ -139,8 +139,8 @@ Partial Public Class XVATedit
                 ElseIf AR = 8 And AC = 20 Then
                     oFps.SetActiveCell(11, 4)
                 ElseIf AR = 11 And AC = 4 Then
-                    ' The header chain ends by entering the first item row at column avsw.
-                    oFps.SetActiveCell(13, avsw)
+                    ' The header chain ends by entering the first item row at column i품목열.
+                    oFps.SetActiveCell(13, i품목열)
                 ElseIf AR = 18 And AC = 5 Then
                     oFps.SetActiveCell(18, 10)
                 ElseIf AR = 18 And AC = 10 Then
@@ -305,12 +305,12 @@ Partial Public Class XVATedit
         Dim i As Integer
         For i = 1 To 4
             Dim 거래내용구분 As String = oFps.Cells(13 + i - 1, 0).Text & oFps.Cells(13 + i - 1, 1).Text
-            avsa = drVAL(oFps.Cells(13 + i - 1, avsy).Text)
-            avsc = drVAL(oFps.Cells(13 + i - 1, avsz).Text)
-            avsd = drVAL(oFps.Cells(13 + i - 1, avta).Text)
-            avse = drVAL(oFps.Cells(13 + i - 1, avtb).Text)
+            d수량 = drVAL(oFps.Cells(13 + i - 1, i수량열).Text)
+            d단가 = drVAL(oFps.Cells(13 + i - 1, i단가열).Text)
+            d공급가 = drVAL(oFps.Cells(13 + i - 1, i공급가열).Text)
+            d세액 = drVAL(oFps.Cells(13 + i - 1, i세액열).Text)
 
-            If 거래내용구분.Trim <> "" Or avsa <> 0 Or avsc <> 0 Or avsd <> 0 Or avse <> 0 Then
+            If 거래내용구분.Trim <> "" Or d수량 <> 0 Or d단가 <> 0 Or d공급가 <> 0 Or d세액 <> 0 Then
                 If svMsg = "입력완료_수정2" OrElse ck작성일자생략.Checked = 0 Then
                     Dim rvC As String() = F날짜변환(oFps, i)
                     If rvC(1).StartsWith("ERR_") Then

@@ -8,19 +8,19 @@ Partial Public Class XVATedit
         InitializeComponent()
     End Sub
 
-    Dim avrl As Integer
+    Dim i거래처코드 As Integer
     Dim avrm As String
 
     Dim avsp As Boolean
     ' Item-row columns (rows 13 to 16), as XVAT writes them into both sheets: item, spec, quantity,
     ' unit price, supply, VAT, remark.
-    Dim avsw As Integer = 2
-    Dim avsx As Integer = 8
-    Dim avsy As Integer = 11
-    Dim avsz As Integer = 14
-    Dim avta As Integer = 19
-    Dim avtb As Integer = 25
-    Dim avtc As Integer = 30
+    Dim i품목열 As Integer = 2
+    Dim i규격열 As Integer = 8
+    Dim i수량열 As Integer = 11
+    Dim i단가열 As Integer = 14
+    Dim i공급가열 As Integer = 19
+    Dim i세액열 As Integer = 25
+    Dim i비고열 As Integer = 30
 
     Dim avtt As System.Drawing.Color
     Dim avtu As System.Drawing.Color
@@ -112,22 +112,22 @@ Partial Public Class XVATedit
                 ' Rows 13 to 16 are the same four item rows whose quantity, amount and tax were
                 ' negated.
                 For i = 0 To 3
-                    Fp수정1S.Cells(13 + i, avsw).Locked = False
-                    Fp수정1S.Cells(13 + i, avsx).Locked = False
-                    Fp수정1S.Cells(13 + i, avsy).Locked = False
-                    Fp수정1S.Cells(13 + i, avsz).Locked = False
-                    Fp수정1S.Cells(13 + i, avta).Locked = False
-                    ' The avtb cell gets the input colour even when it stays locked, so colour
+                    Fp수정1S.Cells(13 + i, i품목열).Locked = False
+                    Fp수정1S.Cells(13 + i, i규격열).Locked = False
+                    Fp수정1S.Cells(13 + i, i수량열).Locked = False
+                    Fp수정1S.Cells(13 + i, i단가열).Locked = False
+                    Fp수정1S.Cells(13 + i, i공급가열).Locked = False
+                    ' The i세액열 cell gets the input colour even when it stays locked, so colour
                     ' alone does not show editability here.
-                    Fp수정1S.Cells(13 + i, avtb).Locked = BooIF(p과세면세 = 1, False, True)
-                    Fp수정1S.Cells(13 + i, avtc).Locked = False
-                    Fp수정1S.Cells(13 + i, avsw).BackColor = 입력색
-                    Fp수정1S.Cells(13 + i, avsx).BackColor = 입력색
-                    Fp수정1S.Cells(13 + i, avsy).BackColor = 입력색
-                    Fp수정1S.Cells(13 + i, avsz).BackColor = 입력색
-                    Fp수정1S.Cells(13 + i, avta).BackColor = 입력색
-                    Fp수정1S.Cells(13 + i, avtb).BackColor = 입력색
-                    Fp수정1S.Cells(13 + i, avtc).BackColor = 입력색
+                    Fp수정1S.Cells(13 + i, i세액열).Locked = BooIF(p과세면세 = 1, False, True)
+                    Fp수정1S.Cells(13 + i, i비고열).Locked = False
+                    Fp수정1S.Cells(13 + i, i품목열).BackColor = 입력색
+                    Fp수정1S.Cells(13 + i, i규격열).BackColor = 입력색
+                    Fp수정1S.Cells(13 + i, i수량열).BackColor = 입력색
+                    Fp수정1S.Cells(13 + i, i단가열).BackColor = 입력색
+                    Fp수정1S.Cells(13 + i, i공급가열).BackColor = 입력색
+                    Fp수정1S.Cells(13 + i, i세액열).BackColor = 입력색
+                    Fp수정1S.Cells(13 + i, i비고열).BackColor = 입력색
                     Fp수정1S.Cells(13 + i, 0).Locked = False
                     Fp수정1S.Cells(13 + i, 1).Locked = False
                     Fp수정1S.Cells(13 + i, 0).BackColor = 입력색
@@ -148,7 +148,7 @@ Partial Public Class XVATedit
             Case 1, 5
                 bt저장후전자발행_수정1.Visible = False
                 bt입력완료_수정1.Visible = True
-                avrl = mCust
+                i거래처코드 = mCust
                 avrm = mCustName
                 tb거래처.Text = mCustName
                 ' For example, the name ABC with code 12 shows as "ABC-12". The trailing "" adds
@@ -209,14 +209,14 @@ Partial Public Class XVATedit
             sheet.Cells(18, 15).Text = util.TRG(-합계3, config.xxPICGUM, "-")
 
             For i = 0 To 3
-                수량 = util.drVAL(sheet.Cells(13 + i, avsy).Value, True)
-                금액 = util.drVAL(sheet.Cells(13 + i, avta).Value, True)
-                세액 = util.drVAL(sheet.Cells(13 + i, avtb).Value, True)
+                수량 = util.drVAL(sheet.Cells(13 + i, i수량열).Value, True)
+                금액 = util.drVAL(sheet.Cells(13 + i, i공급가열).Value, True)
+                세액 = util.drVAL(sheet.Cells(13 + i, i세액열).Value, True)
                 ' Quantity uses the xxPICEA picture, while amount and tax use xxPICGUM. The values
                 ' are negated from what drVAL read, not from the formatted text.
-                sheet.Cells(13 + i, avsy).Text = util.TRG(-수량, config.xxPICEA, "-")
-                sheet.Cells(13 + i, avta).Text = util.TRG(-금액, config.xxPICGUM, "-")
-                sheet.Cells(13 + i, avtb).Text = util.TRG(-세액, config.xxPICGUM, "-")
+                sheet.Cells(13 + i, i수량열).Text = util.TRG(-수량, config.xxPICEA, "-")
+                sheet.Cells(13 + i, i공급가열).Text = util.TRG(-금액, config.xxPICGUM, "-")
+                sheet.Cells(13 + i, i세액열).Text = util.TRG(-세액, config.xxPICGUM, "-")
             Next i
             ' aVAT합계 runs only after all four rows hold their negated text.
             aVAT합계(sheet)
