@@ -10,7 +10,7 @@ Partial Public Class XBROW
         InitializeComponent()
         Me.WORK = WORK
         Me.is메인메뉴 = is메인메뉴
-        atgo = 검색어
+        s초기검색어 = 검색어
         tb검색.Text = 검색어
         atgr = p인수
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class XBROW
     ''' Reset to 1 whenever the blank view or the excluded view is toggled, together with clearing
     ''' the page number.
     ''' </summary>
-    Dim atgt As Integer
+    Dim i현재페이지 As Integer
 
     Private Sub tb검색_KeyUp(sender As Object, e As KeyEventArgs) Handles tb검색.KeyUp
         ' Enter runs bt검색_Click, and Handled = True keeps the key from being processed further.
@@ -51,14 +51,14 @@ Partial Public Class XBROW
         ' uses after changing a view option or the data.
         ctm공란보기.Checked = Not ctm공란보기.Checked
         tbCurrentPageNum.Text = ""
-        atgt = 1
+        i현재페이지 = 1
         ItemForm()
         DataLoad(False)
         Display()
     End Sub
 
     Private Sub ctm멀티커넥션_Click(sender As Object, e As EventArgs) Handles ctm멀티커넥션.Click
-        ' Unlike the other two toggles, this one keeps the current page number and atgt when it
+        ' Unlike the other two toggles, this one keeps the current page number and i현재페이지 when it
         ' refreshes.
         ctm멀티커넥션.Checked = Not ctm멀티커넥션.Checked
         ItemForm()
@@ -271,7 +271,7 @@ Partial Public Class XBROW
     Private Sub ctm제외상호보기_Click(sender As Object, e As EventArgs) Handles ctm제외상호보기.Click
         ctm제외상호보기.Checked = Not ctm제외상호보기.Checked
         tbCurrentPageNum.Text = ""
-        atgt = 1
+        i현재페이지 = 1
         ItemForm()
         DataLoad(False)
         Display()

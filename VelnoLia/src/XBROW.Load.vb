@@ -29,17 +29,17 @@ Partial Public Class XBROW
             str = str & util.drSTR(lstitem.Columns(k).Width, 3)
         Next
 
-        ' atfn holds the layout text read from the key atfp at load, so an unchanged window writes
+        ' s화면설정 holds the layout text read from the key atfp at load, so an unchanged window writes
         ' nothing back.
-        If atfn <> str Then util.cfg(atfp, str)
+        If s화면설정 <> str Then util.cfg(atfp, str)
 
         str = ""
 
         ' The second text is row height in 3 characters, font size formatted as 00.0, one
-        ' character of font style, then the font name. With no rows there is no Rows(0), so atgg
-        ' is saved instead; atgg is the height that F폰트조정 last applied.
+        ' character of font style, then the font name. With no rows there is no Rows(0), so i행높이
+        ' is saved instead; i행높이 is the height that F폰트조정 last applied.
         If lstitem.RowCount = 0 Then
-            str = str & util.drSTR(atgg, 3)
+            str = str & util.drSTR(i행높이, 3)
             str = str & util.TRANS(lstitem.DefaultStyle.Font.SizeInPoints, "00.0")
             str = str & util.drSTR(lstitem.DefaultStyle.Font.Style, 1)
             str = str & lstitem.DefaultStyle.Font.Name
@@ -50,8 +50,8 @@ Partial Public Class XBROW
             str = str & lstitem.DefaultStyle.Font.Name
         End If
 
-        ' This key is the one F폰트조정 reads into atfq, so the comparison is against what was loaded.
-        If atfq <> str Then util.cfg("vstk" & WORK, str)
+        ' This key is the one F폰트조정 reads into s글꼴설정, so the comparison is against what was loaded.
+        If s글꼴설정 <> str Then util.cfg("vstk" & WORK, str)
 
         '-----------------------------------------------------------
         'config.cfg거래처조회환경 조정을 위한 내용
@@ -135,8 +135,8 @@ Partial Public Class XBROW
         Call F시트조정()            '시트{조회창} 크기조정
 
         If WORK = "XBROW LOAD" Or WORK = "XBR20X LOAD" Then
-            ' atft is the index the combo had at load; nothing is asked when it is unchanged.
-            If atft <> cb검색.SelectedIndex Then
+            ' i초기검색항목 is the index the combo had at load; nothing is asked when it is unchanged.
+            If i초기검색항목 <> cb검색.SelectedIndex Then
                 답 = "자동검색항목을 변경 하겠습니까?"
                 답 = MsgBox(답, MsgBoxStyle.YesNo, cb검색.Text)
 
@@ -178,7 +178,7 @@ Partial Public Class XBROW
         KeyPreview = True
         Me.Cursor = Cursors.WaitCursor
         config.x모달창카운트 += 1
-        atgt = 1
+        i현재페이지 = 1
         tbCurrentPageNum.Text = "1"
 
         ctm중간문자검색.Visible = False
@@ -243,7 +243,7 @@ Partial Public Class XBROW
         ctm서명조회.Visible = False
 
         ' Each mode sets atfo as the config section and atfp as the key, which is a prefix plus
-        ' WORK. It then reads the saved layout into atfn.
+        ' WORK. It then reads the saved layout into s화면설정.
         Select Case WORK
             Case "XBROW LOAD"
                 atfo = "거래처환경설정(총합)"
@@ -265,7 +265,7 @@ Partial Public Class XBROW
 
                 atfp = "거래처용지" & WORK
 
-                atfn = util.cfgRead(atfp, atfo, "")
+                s화면설정 = util.cfgRead(atfp, atfo, "")
 
                 F사용자컬러읽기("")
                 tabControl.Visible = True
@@ -294,7 +294,7 @@ Partial Public Class XBROW
 
                 atfp = "품목용지" & WORK
 
-                atfn = util.cfgRead(atfp, atfo, "")
+                s화면설정 = util.cfgRead(atfp, atfo, "")
                 ctm공란보기.Text = "공란 " & config.SaName("호수") & " 보기"
                 ctm제외상호보기.Text = "iidx 입력 " & config.SaName("호수") & " 숨기기"
 
@@ -312,7 +312,7 @@ Partial Public Class XBROW
                 ctm양식변경.Enabled = config.ChkPass("품목양식변경", 70, "")
                 atfo = "명함환경설정"
                 atfp = "명함용지" & WORK
-                atfn = util.cfgRead(atfp, atfo, "")
+                s화면설정 = util.cfgRead(atfp, atfo, "")
 
                 ctm공란보기.Text = "공란 주소보기"
                 ctm제외상호보기.Text = "iidx 입력 숨기기"
@@ -341,9 +341,9 @@ Partial Public Class XBROW
         If is포스 = True Then
             Me.Size = New System.Drawing.Size(800, 500)
         Else
-            ' The numbers are taken from atfn at the positions F시트조정 writes them. If characters
+            ' The numbers are taken from s화면설정 at the positions F시트조정 writes them. If characters
             ' 1-4 are 0600 and characters 5-8 are 0800, the height is 600 and the width is 800.
-            Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(atfn, 9, 5), True)), CInt(util.drVAL(util.SUBS(atfn, 14, 5), True)), CInt(util.drVAL(util.SUBS(atfn, 5, 4), True)), CInt(util.drVAL(util.SUBS(atfn, 1, 4), True)), False)  'Me, 원점Y, 원점X, 폭, 높이
+            Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(s화면설정, 9, 5), True)), CInt(util.drVAL(util.SUBS(s화면설정, 14, 5), True)), CInt(util.drVAL(util.SUBS(s화면설정, 5, 4), True)), CInt(util.drVAL(util.SUBS(s화면설정, 1, 4), True)), False)  'Me, 원점Y, 원점X, 폭, 높이
         End If
 
         If is메인메뉴 = False Then MinimizeBox = False
@@ -360,9 +360,9 @@ Partial Public Class XBROW
                     cb검색.SelectedIndex = config.cfgFGURCODE - 1
                 End If
 
-                ' atft keeps the opening index for the check in XBROW_Closing; atfs is the same
+                ' i초기검색항목 keeps the opening index for the check in XBROW_Closing; atfs is the same
                 ' field as a 1-based code.
-                atft = cb검색.SelectedIndex
+                i초기검색항목 = cb검색.SelectedIndex
                 atfs = cb검색.SelectedIndex + 1
             Case "XBR20X LOAD"
                 If config.cfgFSACODE = 0 Then
@@ -371,9 +371,9 @@ Partial Public Class XBROW
                     cb검색.SelectedIndex = config.cfgFSACODE - 1
                 End If
 
-                atft = cb검색.SelectedIndex
+                i초기검색항목 = cb검색.SelectedIndex
                 atfs = cb검색.SelectedIndex + 1
-            ' This mode sets the combo but sets neither atft nor atfs.
+            ' This mode sets the combo but sets neither i초기검색항목 nor atfs.
             Case "XBR41X LOAD"
                 If config.cfgFMEMCODE = 0 Then
                     cb검색.SelectedIndex = 0
@@ -408,8 +408,8 @@ Partial Public Class XBROW
 
         FpItem.Focus()
 
-        ' When atgo holds text, the key handler runs once at load with the load event's arguments.
-        If atgo <> "" Then
+        ' When s초기검색어 holds text, the key handler runs once at load with the load event's arguments.
+        If s초기검색어 <> "" Then
             XBROW_KeyDown(sender, e) 'cbkeydown 대신 xbrow_keydown 링크처리
         End If
         Me.Cursor = Cursors.Arrow
@@ -453,18 +453,18 @@ Partial Public Class XBROW
         Dim fg As Boolean = is행높이조정
         is행높이조정 = False
 
-        atfn = util.cfgRead(atfp, atfo, "")
+        s화면설정 = util.cfgRead(atfp, atfo, "")
 
         ' From position 19 come the 3-character column widths. What follows them is read below as
         ' height and font when there is no vstk entry.
-        atfv = util.SUBS(atfn, 19, 10000000)
+        s컬럼폭설정 = util.SUBS(s화면설정, 19, 10000000)
 
         atgj = ""
 
         Dim k As Int32
 
         For k = 0 To lstitem.Columns.Count - 1
-            aaa = CInt(util.drVAL(util.SUBS(atfv, k * 3 + 1, 3), True))
+            aaa = CInt(util.drVAL(util.SUBS(s컬럼폭설정, k * 3 + 1, 3), True))
             ' A stored 0 becomes width 50: 080120000 gives widths 80, 120 and 50.
             lstitem.Columns.Item(k).Width = IIf(aaa = 0, 50, aaa)
 
@@ -473,30 +473,30 @@ Partial Public Class XBROW
             atgj = atgj & util.drSTR(aaa, 3)
         Next
 
-        atfq = util.cfgRead("vstk" & WORK, "", "")
+        s글꼴설정 = util.cfgRead("vstk" & WORK, "", "")
 
-        If atfq.Trim = "" Then
+        If s글꼴설정.Trim = "" Then
             ' After the loop k equals the column count. With 3 columns, the height is read at
-            ' characters 10-12 of atfv and the font text starts at 13.
+            ' characters 10-12 of s컬럼폭설정 and the font text starts at 13.
             k = k * 3 + 1
-            폰트 = CInt(util.drVAL(util.SUBS(atfv, k, 3), True))
+            폰트 = CInt(util.drVAL(util.SUBS(s컬럼폭설정, k, 3), True))
             k = k + 3
-            atgk = util.SUBS(atfv, k, 10000000)
+            atgk = util.SUBS(s컬럼폭설정, k, 10000000)
         Else
             ' The vstk entry starts with the 3-character height, and the font text starts at
             ' character 4.
             k = 1
-            폰트 = CInt(util.drVAL(util.SUBS(atfq, k, 3), True))
+            폰트 = CInt(util.drVAL(util.SUBS(s글꼴설정, k, 3), True))
             k = k + 3
-            atgk = util.SUBS(atfq, k, 10000000)
+            atgk = util.SUBS(s글꼴설정, k, 10000000)
         End If
 
         '1. 기본 행높이 정의
         행높이 = util.IntIF(폰트 < 1, 20, 폰트)
 
-        ' A height below 1 becomes 20. The result is kept in atgg for F시트조정 to save when the list
+        ' A height below 1 becomes 20. The result is kept in i행높이 for F시트조정 to save when the list
         ' has no rows.
-        atgg = 행높이
+        i행높이 = 행높이
 
         lstitem.Rows.Default.Height = CSng(행높이)
 
@@ -505,7 +505,7 @@ Partial Public Class XBROW
         lstitem.DefaultStyle.Font = util.F폰트변환(atgk, "새굴림", "09.0")
 
         ' When no vstk entry exists yet, F시트조정 runs now to write one from the sheet just set up.
-        If atfq.Trim = "" Then F시트조정()
+        If s글꼴설정.Trim = "" Then F시트조정()
         is행높이조정 = fg
     End Sub
 

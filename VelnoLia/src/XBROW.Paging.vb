@@ -40,7 +40,7 @@ Partial Public Class XBROW
     ''' </summary>
     Dim 최근검색메뉴 As New System.Collections.ArrayList
     Dim atgq As Object
-    Private atgu As Double
+    Private d마지막페이지 As Double
     ''' <summary>
     ''' Set to True when the page box is clicked.
     ''' </summary>
@@ -262,7 +262,7 @@ Partial Public Class XBROW
         ' Changing tabs always restarts at page 1. After the reload, the first cell is selected
         ' and scrolled into view.
         tbCurrentPageNum.Text = "1"
-        atgt = 1
+        i현재페이지 = 1
         ItemForm()
         DataLoad(False)
         Display()
@@ -270,13 +270,13 @@ Partial Public Class XBROW
     End Sub
 
     Private Sub btnNext_Click(ByVal por As Object, ByVal e As System.EventArgs) Handles btnNext.Click
-        ' Paging stops at either end with a message, so atgt stays between 1 and atgu.
-        If atgt = atgu Then '마지막 페이지이면 
+        ' Paging stops at either end with a message, so i현재페이지 stays between 1 and d마지막페이지.
+        If i현재페이지 = d마지막페이지 Then '마지막 페이지이면 
             MsgBox("")
             Exit Sub
         End If
-        atgt = atgt + 1
-        tbCurrentPageNum.Text = CStr(atgt)
+        i현재페이지 = i현재페이지 + 1
+        tbCurrentPageNum.Text = CStr(i현재페이지)
         ItemForm()
         DataLoad(False)
         Display()
@@ -284,13 +284,13 @@ Partial Public Class XBROW
     End Sub
 
     Private Sub btnPrev_Click(ByVal por As Object, ByVal e As System.EventArgs) Handles btnPrev.Click
-        If atgt = 1 Then
+        If i현재페이지 = 1 Then
             '첫페이지이면
             MsgBox("")
             Exit Sub
         End If
-        atgt = atgt - 1
-        tbCurrentPageNum.Text = CStr(atgt)
+        i현재페이지 = i현재페이지 - 1
+        tbCurrentPageNum.Text = CStr(i현재페이지)
         ItemForm()
         DataLoad(False)
         Display()
@@ -298,13 +298,13 @@ Partial Public Class XBROW
     End Sub
 
     Private Sub btnFirst_Click(ByVal por As Object, ByVal e As System.EventArgs) Handles btnFirst.Click
-        If atgt = 1 Then
+        If i현재페이지 = 1 Then
             '첫페이지이면
             MsgBox("")
             Exit Sub
         End If
         tbCurrentPageNum.Text = "1"
-        atgt = 1
+        i현재페이지 = 1
         ItemForm()
         DataLoad(False)
         Display()
@@ -312,13 +312,13 @@ Partial Public Class XBROW
     End Sub
 
     Private Sub btnLast_Click(ByVal por As Object, ByVal e As System.EventArgs) Handles btnLast.Click
-        If atgt = atgu Then
+        If i현재페이지 = d마지막페이지 Then
             '마지막 페이지이면
             MsgBox("")
             Exit Sub
         End If
-        tbCurrentPageNum.Text = atgu.ToString()
-        atgt = atgu
+        tbCurrentPageNum.Text = d마지막페이지.ToString()
+        i현재페이지 = d마지막페이지
         ItemForm()
         DataLoad(False)
         Display()
@@ -330,20 +330,20 @@ Partial Public Class XBROW
         Select Case e.KeyCode
 
             Case Keys.Enter
-                ' IsNumeric rejects empty text, so later checks see a number. "7" with atgu = 5 is
+                ' IsNumeric rejects empty text, so later checks see a number. "7" with d마지막페이지 = 5 is
                 ' refused, and so is any page when the list is empty.
                 If Not IsNumeric(tbCurrentPageNum.Text) Then
                     MsgBox("숫자만 입력 하시오")
                     tbCurrentPageNum.SelectAll()
                     Exit Sub
                 End If
-                If CDbl(tbCurrentPageNum.Text) > atgu Or CDbl(tbCurrentPageNum.Text) < 1 Or tbCurrentPageNum.Text = "" Or lstitem.RowCount < 1 Then
+                If CDbl(tbCurrentPageNum.Text) > d마지막페이지 Or CDbl(tbCurrentPageNum.Text) < 1 Or tbCurrentPageNum.Text = "" Or lstitem.RowCount < 1 Then
                     MsgBox("조회할 페이지를 확인하세요")
                     tbCurrentPageNum.SelectAll()
                     Exit Sub
                 End If
                 ' CInt rounds fractional input such as "2.5" to the nearest even number, giving 2.
-                atgt = CInt(tbCurrentPageNum.Text)
+                i현재페이지 = CInt(tbCurrentPageNum.Text)
                 ItemForm()
                 DataLoad(False)
                 Display()

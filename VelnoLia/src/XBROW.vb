@@ -41,15 +41,15 @@ Partial Public Class XBROW
     Private Now열 As Int32
     Private Now행 As Int32
     Private Row번호 As Int32
-    Private atfn As String = ""
+    Private s화면설정 As String = ""
     Private atfo As String = ""
     Private atfp As String = ""
-    Private atfq As String
+    Private s글꼴설정 As String
     Private is데이터수정 As Boolean
     Dim atfs As Int32
-    Dim atft As Int32
+    Dim i초기검색항목 As Int32
     Dim UserID As String
-    Dim atfv As String
+    Dim s컬럼폭설정 As String
     Dim atfw As String
     ''' <summary>
     ''' Declared without bounds, so arrPhone is Nothing until assigned, and reading its Length
@@ -85,7 +85,7 @@ Partial Public Class XBROW
 
     Public f As fp유틸
     Dim col상품번호열 As Integer
-    Dim atgg As Integer
+    Dim i행높이 As Integer
 
     Dim 추가탭번호 As String
     Dim 추가탭표시항목 As String
@@ -105,7 +105,7 @@ Partial Public Class XBROW
     ''' </summary>
     Dim last조회시각 As DateTime
     Dim arr중간 As ArrayList
-    Dim atgo As String
+    Dim s초기검색어 As String
     Dim GI_MAIN_DT As DataTable
     Dim arr이체은행 As Object
     Dim retStr As String
