@@ -1,10 +1,10 @@
 Partial Public Class XMEMO
     Inherits System.Windows.Forms.Form
 
-    Dim atwl$
-    Dim atwm$
-    Dim atwn$
-    Dim atwo$
+    Dim s기본화면설정$
+    Dim s설정키$
+    Dim s화면설정$
+    Dim s컬럼폭설정$
     Dim atwq As Boolean
     Dim atws As fp유틸
     Dim atwt As fp유틸
@@ -64,12 +64,12 @@ Partial Public Class XMEMO
 #End Region
 
     ''' <summary>
-    ''' Sets the config key (atwm) and the default layout (atwl) that XMEMO_폼조정_일반 reads: the
+    ''' Sets the config key (s설정키) and the default layout (s기본화면설정) that XMEMO_폼조정_일반 reads: the
     ''' designed top, left (4 characters each), width and height (5 each), with no column widths.
     ''' </summary>
     Private Sub F기본화면설정()
-        Me.atwm = "XMEMO_폼조정"
-        Me.atwl = Format(Me.Top, "0000") & Format(Me.Left, "0000") & Format(Me.Width, "00000") & Format(Me.Height, "00000")
+        Me.s설정키 = "XMEMO_폼조정"
+        Me.s기본화면설정 = Format(Me.Top, "0000") & Format(Me.Left, "0000") & Format(Me.Width, "00000") & Format(Me.Height, "00000")
     End Sub
 
 #Region "접속자"
@@ -219,8 +219,8 @@ Partial Public Class XMEMO
         Fps개인메모.FrozenColumnCount = 2
     End Sub
     ''' <summary>
-    ''' Applies the saved layout string atwn, which is read from config under atwm and atwl, with
-    ''' atwl used when nothing is stored. Characters 1-4, 5-8, 9-13 and 14-18 give the form
+    ''' Applies the saved layout string s화면설정, which is read from config under s설정키 and s기본화면설정, with
+    ''' s기본화면설정 used when nothing is stored. Characters 1-4, 5-8, 9-13 and 14-18 give the form
     ''' geometry. From character 19 come 3-character column widths, then a 10-character date, then a
     ''' 3-character panel height.
     ''' </summary>
@@ -231,22 +231,22 @@ Partial Public Class XMEMO
         '------------
 
         '-- 폼조정
-        Me.atwn = cfgRead(Me.atwm, Me.atwl, "") : If Me.atwn.Trim = "" Then Me.atwn = Me.atwl
-        F폼조정_독립(Me, CInt(drVAL(SUBS(Me.atwn, 9, 5), True)), CInt(drVAL(SUBS(Me.atwn, 14, 5), True)), CInt(drVAL(SUBS(Me.atwn, 5, 4), True)), CInt(drVAL(SUBS(Me.atwn, 1, 4), True)), False)
+        Me.s화면설정 = cfgRead(Me.s설정키, Me.s기본화면설정, "") : If Me.s화면설정.Trim = "" Then Me.s화면설정 = Me.s기본화면설정
+        F폼조정_독립(Me, CInt(drVAL(SUBS(Me.s화면설정, 9, 5), True)), CInt(drVAL(SUBS(Me.s화면설정, 14, 5), True)), CInt(drVAL(SUBS(Me.s화면설정, 5, 4), True)), CInt(drVAL(SUBS(Me.s화면설정, 1, 4), True)), False)
 
         '-- 스프레드 조정
 
-        Me.atwo = SUBS(Me.atwn, 19, 10000000) : If Me.atwo.Trim.Length = 0 Then Me.atwo = SUBS(Me.atwl, 19, 10000000)
+        Me.s컬럼폭설정 = SUBS(Me.s화면설정, 19, 10000000) : If Me.s컬럼폭설정.Trim.Length = 0 Then Me.s컬럼폭설정 = SUBS(Me.s기본화면설정, 19, 10000000)
         For i As Integer = 0 To fps대화.Columns.Count - 1
             Dim SVw As Integer
-            ' Column i reads characters i*3+1 to i*3+3 of atwo. Example: for column 2 that is
+            ' Column i reads characters i*3+1 to i*3+3 of s컬럼폭설정. Example: for column 2 that is
             ' characters 7-9, and "045" gives a width of 45. Zero or a negative value gives 30,
             ' and both grids get the same width.
-            SVw = CInt(drVAL(SUBS(Me.atwo, i * 3 + 1, 3), True)) : fps대화.Columns(i).Width = IIf(SVw <= 0, 30, SVw)
+            SVw = CInt(drVAL(SUBS(Me.s컬럼폭설정, i * 3 + 1, 3), True)) : fps대화.Columns(i).Width = IIf(SVw <= 0, 30, SVw)
             Fps개인메모.Columns(i).Width = IIf(SVw <= 0, 30, SVw)
         Next
         '-- 슬립
-        SVxxsp = SUBS(Me.atwo, fps대화.Columns.Count * 3 + 1, 10000000)
+        SVxxsp = SUBS(Me.s컬럼폭설정, fps대화.Columns.Count * 3 + 1, 10000000)
         Dim SVsp_panel1 As Integer
         ' A stored panel height of 30 or less becomes 100. Example: "025" gives 100, and "150"
         ' gives 150.
