@@ -2,8 +2,8 @@ Partial Public Class frm최근거래가격표
     Inherits System.Windows.Forms.Form
 
     Private rst As System.ComponentModel.IContainer
-    Private rua As String
-    Private rub As String
+    Private s설정키 As String
+    Private s화면설정 As String
     Private rul As Long
 
     '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
@@ -355,8 +355,8 @@ Partial Public Class frm최근거래가격표
         buf &= StrIF(Me.ck최근1년매출액.Checked, "Y", "N")
         buf &= StrIF(Me.ckAS상담표시.Checked, "Y", "N")
 
-        If Me.rub <> buf Then
-            cfg(Me.rua, buf)
+        If Me.s화면설정 <> buf Then
+            cfg(Me.s설정키, buf)
         End If
 
         ' The cached value is updated after saving so it stays equal to the stored setting.

@@ -14,11 +14,11 @@ Partial Public Class frm최근거래가격표
     ''' </summary>
     Private i최초연도 As Integer
     ''' <summary>
-    ''' Fallback layout string, used when cfgRead returns blank text for the key in rua.
+    ''' Fallback layout string, used when cfgRead returns blank text for the key in s설정키.
     ''' </summary>
     Private s기본화면설정 As String
     ''' <summary>
-    ''' Tail of rub starting at character 19: panel height, then column widths, then option
+    ''' Tail of s화면설정 starting at character 19: panel height, then column widths, then option
     ''' characters.
     ''' </summary>
     Private ruc As String
@@ -204,8 +204,8 @@ Partial Public Class frm최근거래가격표
     Private Sub F폼조정()
         Dim 칼럼묶음, X As String, i As Integer, CW As Integer
         '/////////////////////////////////////////////////////////////////////////
-        rub = cfgRead(rua, s기본화면설정, "")
-        If rub.Trim = "" Then rub = s기본화면설정
+        s화면설정 = cfgRead(s설정키, s기본화면설정, "")
+        If s화면설정.Trim = "" Then s화면설정 = s기본화면설정
         ' In POS mode the stored geometry in the first 18 characters is ignored.
         If Me.is포스 Then
             Me.Size = New System.Drawing.Size(800, 500)
@@ -213,10 +213,10 @@ Partial Public Class frm최근거래가격표
             FpS매입.Rows.Default.Height = 30
 
         Else
-            F폼조정_독립(Me, drVAL(SUBS(rub, 9, 5), True), drVAL(SUBS(rub, 14, 5), True), drVAL(SUBS(rub, 5, 4), True), drVAL(SUBS(rub, 1, 4), True), False)
+            F폼조정_독립(Me, drVAL(SUBS(s화면설정, 9, 5), True), drVAL(SUBS(s화면설정, 14, 5), True), drVAL(SUBS(s화면설정, 5, 4), True), drVAL(SUBS(s화면설정, 1, 4), True), False)
         End If
 
-        ruc = SUBS(rub, 19, 10000000)
+        ruc = SUBS(s화면설정, 19, 10000000)
         Panel1.Height = drVAL(SUBS(ruc, 1, 3), True)
         칼럼묶음 = SUBS(ruc, 4, 10000000)
         For i = 0 To FpS.Columns.Count - 1
@@ -254,9 +254,9 @@ Partial Public Class frm최근거래가격표
     Public Sub F처리옵션()
         Dim 칼럼묶음, X As String
         '/////////////////////////////////////////////////////////////////////////
-        rub = cfgRead(rua, s기본화면설정, "")
-        If rub.Trim = "" Then rub = s기본화면설정
-        ruc = SUBS(rub, 19, 10000000)
+        s화면설정 = cfgRead(s설정키, s기본화면설정, "")
+        If s화면설정.Trim = "" Then s화면설정 = s기본화면설정
+        ruc = SUBS(s화면설정, 19, 10000000)
         칼럼묶음 = SUBS(ruc, 4, 10000000)
         칼럼묶음 = SUBS(칼럼묶음, FpS.Columns.Count * 3 + 1, 10000000)
         X = SUBS(칼럼묶음, FpS매입.Columns.Count * 3 + 1, 10000000)
