@@ -5,9 +5,9 @@ Partial Public Class WS_ITEM
     Dim asoj As DataView
     Dim asor As Integer
     Dim asos As Integer
-    Dim asot As fp유틸
+    Dim fpu품목 As fp유틸
     Dim aspj As C본사재고
-    Dim aspk As DataTable
+    Dim dt본사재고 As DataTable
     Dim aspl As DataTable
 
     Private Sub F초기설정()
@@ -21,26 +21,26 @@ Partial Public Class WS_ITEM
         n = Val(util.SUBS(p1, 1, 2))
 
         If FreeFormUtil.CHK_FORM(n, br.GetUpperBound(0), p1, "") = False Then Return
-        asot = New fp유틸(FpItem)
-        ReDim asot.spFIELD(n + 2, 4)
-        asot.spFIELD(0, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677552) : asot.spFIELD(0, 1) = "" : asot.spFIELD(0, 2) = "" : asot.spFIELD(0, 3) = ""
-        asot.spFIELD(1, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677566) : asot.spFIELD(1, 1) = "" : asot.spFIELD(1, 2) = "" : asot.spFIELD(1, 3) = ""
-        asot.spFIELD(2, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677578) : asot.spFIELD(2, 1) = "" : asot.spFIELD(2, 2) = "" : asot.spFIELD(2, 3) = ""
+        fpu품목 = New fp유틸(FpItem)
+        ReDim fpu품목.spFIELD(n + 2, 4)
+        fpu품목.spFIELD(0, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677552) : fpu품목.spFIELD(0, 1) = "" : fpu품목.spFIELD(0, 2) = "" : fpu품목.spFIELD(0, 3) = ""
+        fpu품목.spFIELD(1, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677566) : fpu품목.spFIELD(1, 1) = "" : fpu품목.spFIELD(1, 2) = "" : fpu품목.spFIELD(1, 3) = ""
+        fpu품목.spFIELD(2, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677578) : fpu품목.spFIELD(2, 1) = "" : fpu품목.spFIELD(2, 2) = "" : fpu품목.spFIELD(2, 3) = ""
         For i = 1 To n
             Dim p3 As Integer = Val(util.SUBS(p1, 4 * i - 1, 2))
-            asot.spFIELD(i + 2, 0) = br(p3, 1)  '필드별 표시명
-            asot.spFIELD(i + 2, 1) = br(p3, 4)  '필드별 배열순서
-            asot.spFIELD(i + 2, 3) = br(p3, 2)
-            asot.spFIELD(i + 2, 4) = p3 - 1
+            fpu품목.spFIELD(i + 2, 0) = br(p3, 1)  '필드별 표시명
+            fpu품목.spFIELD(i + 2, 1) = br(p3, 4)  '필드별 배열순서
+            fpu품목.spFIELD(i + 2, 3) = br(p3, 2)
+            fpu품목.spFIELD(i + 2, 4) = p3 - 1
         Next
-        asot.F항목변경값불러오기(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677590))
-        asot.spEXTEND = {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677610), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677622)}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677628), ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677640), ""}}
-        asot.fp정의(True, True)
+        fpu품목.F항목변경값불러오기(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677590))
+        fpu품목.spEXTEND = {{ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677610), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677622)}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677628), ""}, {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677640), ""}}
+        fpu품목.fp정의(True, True)
 
         asor = -1
         asos = -1
-        For i = 0 To asot.spFIELD.GetUpperBound(0)
-            Select Case asot.spFIELD(i, 0).ToUpper
+        For i = 0 To fpu품목.spFIELD.GetUpperBound(0)
+            Select Case fpu품목.spFIELD(i, 0).ToUpper
                 Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677650) : asor = i
                 Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677658) : asos = i
             End Select
@@ -94,9 +94,9 @@ Partial Public Class WS_ITEM
             lstItem.SetActiveCell(0, 0)
             lstItem.AddSelection(0, 0, 1, 1)
         End If
-        lstItem.SetColumnVisible(asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677686), True, True), False)      '색깔
-        lstItem.SetColumnVisible(asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677698), True, True), False)   '사이즈
-        lstItem.SetColumnVisible(asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677710), True, True), False)         '재고제로품목명 1
+        lstItem.SetColumnVisible(fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677686), True, True), False)      '색깔
+        lstItem.SetColumnVisible(fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677698), True, True), False)   '사이즈
+        lstItem.SetColumnVisible(fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3677710), True, True), False)         '재고제로품목명 1
         lstItem.Columns(0).Width = 1
         If is멀티체크 = True Then
             lstItem.Columns(1, 2).Visible = True
@@ -149,8 +149,8 @@ Partial Public Class WS_ITEM
         Dim i As Integer
         Dim pLen As Integer
         Dim p4, p6, p7 As String
-        For i = 3 To asot.spFIELD.GetUpperBound(0)
-            p7 = asot.spFIELD(i, 3)
+        For i = 3 To fpu품목.spFIELD.GetUpperBound(0)
+            p7 = fpu품목.spFIELD(i, 3)
             If p7 <> ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3678150) Then
                 If p7 <> ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3678180) Then
                     If p7 <> ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3678192) Then
@@ -204,12 +204,12 @@ Partial Public Class WS_ITEM
         Else
             asoj.Sort = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679202)
         End If
-        If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679222), False, True) > -1 Or asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679232), False, True) > -1 Then
+        If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679222), False, True) > -1 Or fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679232), False, True) > -1 Then
             Dim v사f As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679246)
             aspl = New DataTable() : daA = New OleDbDataAdapter(v사f, cn) : daA.Fill(aspl)
             aspl.DefaultView.Sort = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679352)
-            aspk = New DataTable
-            aspj = New C본사재고(aspk)
+            dt본사재고 = New DataTable
+            aspj = New C본사재고(dt본사재고)
             aspj.F본사현재고산출(cn)
         End If
 

@@ -6,7 +6,7 @@ Partial Public Class WS_ITEM
 
     '내 전용변수 ===============
 
-    Private asop, asoq As Boolean
+    Private is대분류명변경, is대분류편집중 As Boolean
     Private asou As Integer
     ''' <summary>
     ''' al선택품목코드 and al선택품목수량 are read as parallel lists by index, item codes in al선택품목코드 and quantities in
@@ -261,10 +261,10 @@ Partial Public Class WS_ITEM
             End If
         Else
 
-            util.arrObjADD(retArr, lstItem.Cells(rowSel, asot.pos("품목", True, True)).Value, _
-            lstItem.Cells(rowSel, asot.pos("수량", True, True)).Value, _
-            lstItem.Cells(rowSel, asot.pos("단가", True, True)).Value)
-            xItem최근선택코드 = lstItem.Cells(rowSel, asot.pos("선택코드", True, True)).Value
+            util.arrObjADD(retArr, lstItem.Cells(rowSel, fpu품목.pos("품목", True, True)).Value, _
+            lstItem.Cells(rowSel, fpu품목.pos("수량", True, True)).Value, _
+            lstItem.Cells(rowSel, fpu품목.pos("단가", True, True)).Value)
+            xItem최근선택코드 = lstItem.Cells(rowSel, fpu품목.pos("선택코드", True, True)).Value
         End If
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -360,9 +360,9 @@ Partial Public Class WS_ITEM
 
                 Me.Close()
 
-            ' The case value is computed from Keys.Space and asoq, and a match moves focus to the
+            ' The case value is computed from Keys.Space and is대분류편집중, and a match moves focus to the
             ' search box.
-            Case CInt(Keys.Space) And (asoq = False)
+            Case CInt(Keys.Space) And (is대분류편집중 = False)
 
                 tb검색.Focus()
 
@@ -416,8 +416,8 @@ Partial Public Class WS_ITEM
 
     Private Sub FpPart_EditModeOn(ByVal sender As Object, ByVal e As System.EventArgs) Handles FpPart.EditModeOn
         Dim editor1 As FarPoint.Win.Spread.CellType.GeneralEditor
-        ' asoq stays True until EditModeOff clears it.
-        asoq = True
+        ' is대분류편집중 stays True until EditModeOff clears it.
+        is대분류편집중 = True
         editor1 = CType(FpPart.EditingControl, FarPoint.Win.Spread.CellType.GeneralEditor)
 
 
@@ -437,16 +437,16 @@ Partial Public Class WS_ITEM
         ' Column 1 is locked again after every edit, so renaming needs a new unlock, which
         ' CellDoubleClick through lstPartCB(False) is the only path shown to give.
         lstPart.Columns(1).Locked = True
-        asoq = False
+        is대분류편집중 = False
 
         Call lstPartCB(True)
 
 
-        ' The rename is written only for a selected category and only if EditChange set asop; the
+        ' The rename is written only for a selected category and only if EditChange set is대분류명변경; the
         ' name is passed as an OleDb parameter, and Nothing becomes an empty string.
         If Now대분류코드 > 0 Then
 
-            If (asop = True) Then
+            If (is대분류명변경 = True) Then
                 Dim cmd As OleDb.OleDbCommand
                 Dim cnn As OleDb.OleDbConnection
 
@@ -462,8 +462,8 @@ Partial Public Class WS_ITEM
                 F작업로그기록(cnn, Now대분류코드 & " : " & Now대분류명, "대분류명변경", False, "", 0, "W_ITEM")
 
                 cnn.Close()
-                ' Clearing asop means a later edit-off without typing does not write again.
-                asop = False
+                ' Clearing is대분류명변경 means a later edit-off without typing does not write again.
+                is대분류명변경 = False
 
             End If
         Else
@@ -474,7 +474,7 @@ Partial Public Class WS_ITEM
     End Sub
 
     Private Sub FpPart_EditChange(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles FpPart.EditChange
-        asop = True
+        is대분류명변경 = True
     End Sub
 
     Private Sub FpItem_LeaveCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.LeaveCellEventArgs) Handles FpItem.LeaveCell
@@ -552,7 +552,7 @@ Partial Public Class WS_ITEM
                 End If
 
 
-            Case CInt(Keys.Space) And (asoq = False)
+            Case CInt(Keys.Space) And (is대분류편집중 = False)
 
                 tb검색.Focus()
 

@@ -22,7 +22,7 @@ Partial Public Class WS_ITEM
         iRow = lstItem.ActiveRowIndex
         ' Reads the code from the active row's 품목코드 column. An empty cell converts to 0, which
         ' stops here with a message.
-        Now품목코드 = CInt(lstItem.Cells(iRow, asot.pos("품목코드", True, True)).Value)
+        Now품목코드 = CInt(lstItem.Cells(iRow, fpu품목.pos("품목코드", True, True)).Value)
 
         If Now품목코드 = 0 Then
             MsgBox("품목자료가 없습니다.")

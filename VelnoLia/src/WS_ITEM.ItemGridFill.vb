@@ -4,8 +4,8 @@ Partial Public Class WS_ITEM
     ''' <summary>
     ''' Rebuilds the whole item grid lstItem from dt_pub, one grid row per table row. Helper
     ''' objects and the inbound/outbound tables are built only when a column that needs them is
-    ''' on the grid, and asot.pos returning -1 means that column is absent. Each cell is then
-    ''' filled according to the field table asot.spFIELD. After the fill the method adjusts
+    ''' on the grid, and fpu품목.pos returning -1 means that column is absent. Each cell is then
+    ''' filled according to the field table fpu품목.spFIELD. After the fill the method adjusts
     ''' branch headers, calls 선택항목_다시읽기, sorts if configured, sets the window title and places the
     ''' first selection.
     ''' </summary>
@@ -28,7 +28,7 @@ Partial Public Class WS_ITEM
             Dim 가상거래처단가S(-1) As String
             ' Prices are gathered only for a positive p거래처코드 and when the matching column is
             ' on the grid; otherwise the Integer array keeps its default zeros.
-            If p거래처코드 > 0 AndAlso asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679364), False, True) > -1 Then
+            If p거래처코드 > 0 AndAlso fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679364), False, True) > -1 Then
                 For i = 0 To dt_pub.Rows.Count - 1
                     가상거래처단가(i) = util.NullToNum(dt_pub.Rows(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679380)))
                 Next
@@ -48,12 +48,12 @@ Partial Public Class WS_ITEM
             ' aspg and asph are form fields, so when their column is absent they keep whatever
             ' object an earlier call left in them; the LOT branches further down read them
             ' through 로트수량.
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679392), False, True) > -1 Then
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679392), False, True) > -1 Then
                 aspg = New ITEM_로트(Me)
             End If
             ' Same as aspg but built with the extra True argument; asph backs the second
             ' LOT-aware quantity column.
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679404), False, True) > -1 Then
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679404), False, True) > -1 Then
                 asph = New ITEM_로트(Me, True)
             End If
 
@@ -61,22 +61,22 @@ Partial Public Class WS_ITEM
             ' Any one of three branch-stock columns is enough to build 매장재고, and the later
             ' header updates and branch lookups assume it exists whenever their own column is
             ' present.
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679420), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679432), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679448), False, True) > -1 Then
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679420), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679432), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679448), False, True) > -1 Then
                 ' Each of these three pairs renames header row 0 of one column, but only if
                 ' that column is on the grid, before 매장재고 is built.
-                If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679464), False, True) > -1 Then
-                    lstItem.ColumnHeader.Cells(0, asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679476), False, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679488)
+                If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679464), False, True) > -1 Then
+                    lstItem.ColumnHeader.Cells(0, fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679476), False, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679488)
                 End If
-                If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679500), False, True) > -1 Then
-                    lstItem.ColumnHeader.Cells(0, asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679516), False, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679532)
+                If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679500), False, True) > -1 Then
+                    lstItem.ColumnHeader.Cells(0, fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679516), False, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679532)
                 End If
-                If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679548), False, True) > -1 Then
-                    lstItem.ColumnHeader.Cells(0, asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679564), False, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679580)
+                If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679548), False, True) > -1 Then
+                    lstItem.ColumnHeader.Cells(0, fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679564), False, True)).Text = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679580)
                 End If
 
-                매장재고 = New C매장재고(dt_pub, Me.lstItem, asot, s일자)
+                매장재고 = New C매장재고(dt_pub, Me.lstItem, fpu품목, s일자)
             End If
 
             ' 본사재고 is created under two rule sets chosen by config.svFJEGO: at 0 any of ten
@@ -85,28 +85,28 @@ Partial Public Class WS_ITEM
             ' svFJEGO never builds it.
             Dim 본사재고 As C본사재고 = Nothing
             If config.svFJEGO = 0 AndAlso _
-            (asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679596), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679604), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679616), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679628), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679636), False, True) > -1 Or _
-            asot.pos(config.cfgFPHANG1 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679650), False, True) > -1 Or _
-            asot.pos(config.cfgFPHANG2 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679658), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679666), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679680), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679690), False, True) > -1) Then
-                본사재고 = New C본사재고(dt_pub, Me.lstItem, asot, s일자)
-            ElseIf config.svFJEGO >= 1 AndAlso (asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679704), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679716), False, True) > -1) Then
-                본사재고 = New C본사재고(dt_pub, Me.lstItem, asot, s일자)
+            (fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679596), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679604), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679616), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679628), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679636), False, True) > -1 Or _
+            fpu품목.pos(config.cfgFPHANG1 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679650), False, True) > -1 Or _
+            fpu품목.pos(config.cfgFPHANG2 + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679658), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679666), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679680), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679690), False, True) > -1) Then
+                본사재고 = New C본사재고(dt_pub, Me.lstItem, fpu품목, s일자)
+            ElseIf config.svFJEGO >= 1 AndAlso (fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679704), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679716), False, True) > -1) Then
+                본사재고 = New C본사재고(dt_pub, Me.lstItem, fpu품목, s일자)
             End If
 
             ' 박스재고 is built only when either of its two columns is present, and it is read
             ' only when config.cfgFJUNINP5 is 5.
             Dim 박스재고 As C박스재고 = Nothing
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679728), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679740), False, True) > -1 Then
-                박스재고 = New C박스재고(dt_pub, Me.lstItem, asot, s일자)
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679728), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679740), False, True) > -1 Then
+                박스재고 = New C박스재고(dt_pub, Me.lstItem, fpu품목, s일자)
             End If
 
             ' a입고 starts as an empty array and collects positive entries of config.OUTARR. It
@@ -122,12 +122,12 @@ Partial Public Class WS_ITEM
 
             ' Any of these six columns needs the movement tables aspa, aspb and dtS, so the
             ' database is opened only in this case.
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679752), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679768), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679784), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679796), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679812), False, True) > -1 Or _
-            asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679826), False, True) > -1 Then
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679752), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679768), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679784), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679796), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679812), False, True) > -1 Or _
+            fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3679826), False, True) > -1 Then
                 ' sQRY삭제 becomes a fixed opening text, then every row's key followed by a
                 ' separator, and the trim below removes exactly one trailing character. With
                 ' keys 11, 12 and 13 it ends as the opening, the three keys with separators
@@ -239,8 +239,8 @@ Partial Public Class WS_ITEM
                     ' Fields start at index 3, so grid columns 0 to 2 are never written by
                     ' this loop. Columns of spFIELD are used as 0 for the display field, 1 for
                     ' the cell format and 3 for the source field name.
-                    For i = 3 To asot.spFIELD.GetUpperBound(0)
-                        s항목 = asot.spFIELD(i, 3) ' fieldname
+                    For i = 3 To fpu품목.spFIELD.GetUpperBound(0)
+                        s항목 = fpu품목.spFIELD(i, 3) ' fieldname
                         ' When drAT returns 0 for the field name, the cell value is read
                         ' straight from the row under that name; every other field is computed
                         ' by the display-field switch below.
@@ -256,11 +256,11 @@ Partial Public Class WS_ITEM
                             ' With a non-blank cfgFPHANG3, this field takes another row column
                             ' directly, and the GoTo skips the computed switch and goes
                             ' straight to writing the cell.
-                            If config.cfgFPHANG3.Trim <> "" AndAlso asot.spFIELD(i, 3) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3680398) Then
+                            If config.cfgFPHANG3.Trim <> "" AndAlso fpu품목.spFIELD(i, 3) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3680398) Then
                                 obj = .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3680428))
                                 GoTo obj설정_CONTINUE
                             End If
-                            Select Case asot.spFIELD(i, 0) ' disp_fld
+                            Select Case fpu품목.spFIELD(i, 0) ' disp_fld
                                 ' Branches in this switch set obj and, in some cases, 입고수량 and
                                 ' cell colours. The later write step uses whatever obj holds
                                 ' after the switch.
@@ -344,13 +344,13 @@ Partial Public Class WS_ITEM
                                     적정마진 = 0
                                     적정단가 = 0
 
-                                    ' k holds the row's lookup value for aspk and aspl here.
+                                    ' k holds the row's lookup value for dt본사재고 and aspl here.
                                     ' DefaultView.Find requires a Sort on those views, and k
                                     ' is reused as a loop counter later in the same row.
                                     k = util.NullToNum(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681064)))
-                                    점번 = aspk.DefaultView.Find(k)
+                                    점번 = dt본사재고.DefaultView.Find(k)
                                     If 점번 > -1 Then
-                                        적정마진 = util.NullToNum(aspk.DefaultView(점번)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681082)))
+                                        적정마진 = util.NullToNum(dt본사재고.DefaultView(점번)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681082)))
                                     End If
                                     점번 = aspl.DefaultView.Find(k)
                                     If 점번 > -1 Then
@@ -362,7 +362,7 @@ Partial Public Class WS_ITEM
                                     ' 10, 가상재고 12 and 적정마진 3 it becomes 10 + 3 × 12 = 46. With
                                     ' 가상재고 0, 적정단가 24 and 적정마진 5 it becomes 10 × 24 + 5 = 245.
                                     If 가상재고 = 0 And 적정단가 = 0 Then
-                                        If asot.spFIELD(i, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681106) Then
+                                        If fpu품목.spFIELD(i, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681106) Then
                                             obj = 입고수량
                                         Else
                                             obj = MainUt.Ea2Box(0, 입고수량, True, 0, 0, False)
@@ -377,7 +377,7 @@ Partial Public Class WS_ITEM
                                         Else
                                             입고수량 = 입고수량 * 적정단가 + 적정마진
                                         End If
-                                        If asot.spFIELD(i, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681116) Then
+                                        If fpu품목.spFIELD(i, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681116) Then
                                             obj = 입고수량
                                         Else
                                             obj = MainUt.Ea2Box(가상재고 + 적정단가, 입고수량, True, 0, 0, False)
@@ -394,7 +394,7 @@ Partial Public Class WS_ITEM
                                     If config.svFJEGO = 0 Then
                                         입고수량 = 본사재고.F본사재고(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681230)))(1)
                                     End If
-                                    Select Case asot.spFIELD(i, 0)
+                                    Select Case fpu품목.spFIELD(i, 0)
                                         ' The row value minus 입고수량 is clamped at zero: 20 - 14
                                         ' gives 6, 10 - 14 gives 0. The second column
                                         ' multiplies by the row's price and formats it through
@@ -403,7 +403,7 @@ Partial Public Class WS_ITEM
                                         Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681242), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681250)
                                             가상단가 = .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681262)) - 입고수량
                                             가상단가 = IIf(가상단가 > 0, 가상단가, 0)
-                                            If asot.spFIELD(i, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681276) Then
+                                            If fpu품목.spFIELD(i, 0) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681276) Then
                                                 obj = 가상단가
                                             Else
                                                 obj = util.TRG(가상단가 * .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681284)), config.xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681296))
@@ -437,7 +437,7 @@ Partial Public Class WS_ITEM
                                                     lstItem.Cells(r재고, asos).BackColor = ColorTranslator.FromHtml(col(0))
                                                     lstItem.Cells(r재고, asos).ForeColor = ColorTranslator.FromHtml(col(1))
                                                 End If
-                                            ElseIf 입고수량 < .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681428)) And asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681442), False, True) = -1 Then
+                                            ElseIf 입고수량 < .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681428)) And fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681442), False, True) = -1 Then
                                                 lstItem.Cells(r재고, asor).BackColor = Color.FromArgb(255, 153, 128)
                                             Else
                                                 Select Case s품구
@@ -476,7 +476,7 @@ Partial Public Class WS_ITEM
                                 ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681748), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681760), _
                                 ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681772), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681784), _
                                 ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3681796)
-                                    점번 = Array.IndexOf(config.a확장단가JW, asot.spFIELD(i, 0))
+                                    점번 = Array.IndexOf(config.a확장단가JW, fpu품목.spFIELD(i, 0))
                                     ' The display field's position in config.a확장단가JW plus 12
                                     ' selects the slot passed to F출고JS변환값; the third entry,
                                     ' index 2, reads slot 14.
@@ -533,14 +533,14 @@ Partial Public Class WS_ITEM
                                     ' below outbound, 25 against 30, takes the configured HTML
                                     ' colour; otherwise I품절수 below the row threshold takes
                                     ' salmon.
-                                    If asor > -1 And asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682102), False, True) > -1 And asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682110), False, True) > -1 Then
+                                    If asor > -1 And fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682102), False, True) > -1 And fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682110), False, True) > -1 Then
                                         If 입출고합계 + 입고수량 < 출고수량 Then
                                             lstItem.Cells(r재고, asor).BackColor = ColorTranslator.FromHtml(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682122))
                                         ElseIf I품절수 < .Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682140)) Then
                                             lstItem.Cells(r재고, asor).BackColor = Color.FromArgb(255, 153, 128)
                                         End If
                                     End If
-                                    Select Case asot.spFIELD(i, 0)
+                                    Select Case fpu품목.spFIELD(i, 0)
                                         Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682154)
                                             obj = 입고합계
                                         Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682170)
@@ -608,13 +608,13 @@ obj설정_CONTINUE:
                         ' ItemUT.PHOTO인식 with a property read late-bound through CallByName.
                         ' Numeric values are stored as sortable values through f숫자소트변환 without
                         ' changing the cell type; anything else is written as text.
-                        If util.EMPTY(asot.spFIELD(i, 1)) Then
+                        If util.EMPTY(fpu품목.spFIELD(i, 1)) Then
                             lstItem.Cells(r재고, i).CellType = util_Farpoint.TxtCell
                             lstItem.Cells(r재고, i).Text = util.NullToStr(obj)
-                        ElseIf asot.spFIELD(i, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682404) Then
+                        ElseIf fpu품목.spFIELD(i, 1) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682404) Then
                             ItemUT.PHOTO인식(Me.lstItem, r재고, i, util.NullToStr(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682414))), CStr(CallByName(.Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682428)), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682442), CallType.Get)))
                         ElseIf util.drTYPE(obj) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682454) Then
-                            lstItem.Cells(r재고, i).Value = asot.f숫자소트변환(util.NullToNum(obj), asot.spFIELD(i, 1))
+                            lstItem.Cells(r재고, i).Value = fpu품목.f숫자소트변환(util.NullToNum(obj), fpu품목.spFIELD(i, 1))
                         Else
                             lstItem.Cells(r재고, i).CellType = util_Farpoint.TxtCell
                             lstItem.Cells(r재고, i).Text = CStr(obj)
@@ -622,9 +622,9 @@ obj설정_CONTINUE:
                     Next
                     ' Extended columns copy raw row values. Here pos is called with True as
                     ' its second argument, unlike the lookups elsewhere in this method.
-                    For i = 0 To asot.spEXTEND.GetUpperBound(0)
-                        s항목 = asot.spEXTEND(i, 0)
-                        lstItem.Cells(r재고, asot.pos(s항목, True, True)).Value = .Item(s항목)
+                    For i = 0 To fpu품목.spEXTEND.GetUpperBound(0)
+                        s항목 = fpu품목.spEXTEND(i, 0)
+                        lstItem.Cells(r재고, fpu품목.pos(s항목, True, True)).Value = .Item(s항목)
                     Next
                     ' Rows whose flag field equals the fixed value get silver text on the
                     ' whole row, on top of any cell colours set above.
@@ -636,13 +636,13 @@ obj설정_CONTINUE:
 
             ' Branch header updates run after all rows are filled, and each needs 매장재고, which
             ' one of the three columns at the top must have caused to be built.
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682478), False, True) > -1 Then
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682478), False, True) > -1 Then
                 매장재고.F지점재고헤더변경()
             End If
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682490), False, True) > -1 Then
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682490), False, True) > -1 Then
                 매장재고.F지점박스재고헤더변경()
             End If
-            If asot.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682506), False, True) > -1 Then
+            If fpu품목.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3682506), False, True) > -1 Then
                 매장재고.F지점박스환산헤더변경()
             End If
 

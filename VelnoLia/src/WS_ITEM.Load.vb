@@ -206,9 +206,9 @@ Partial Public Class WS_ITEM
 
       asom = a : ason = b
 
-      ' With no saved window settings, asop is used and written back so the next read finds a
+      ' With no saved window settings, is대분류명변경 is used and written back so the next read finds a
       ' value.
-      s창설정 = cfgRead("WS_ITEM.화면환경") : If s창설정.Trim = "" Then s창설정 = asop : cfg("WS_ITEM.화면환경", s창설정)
+      s창설정 = cfgRead("WS_ITEM.화면환경") : If s창설정.Trim = "" Then s창설정 = is대분류명변경 : cfg("WS_ITEM.화면환경", s창설정)
       ' Layout fields are taken by position: top at 9, left at 14, width at 5, height at 1.
       F폼조정_독립(Me, drVAL(SUBS(s창설정, 9, 5)), drVAL(SUBS(s창설정, 14, 5)), drVAL(SUBS(s창설정, 5, 4)), drVAL(SUBS(s창설정, 1, 4)))
 
@@ -262,7 +262,7 @@ Partial Public Class WS_ITEM
       Next
 
 
-      s그리드설정 = cfgRead("WS_ITEM.그리드환경") : If s그리드설정.Trim = "" Then s그리드설정 = asoq : cfg("WS_ITEM.그리드환경", s그리드설정)
+      s그리드설정 = cfgRead("WS_ITEM.그리드환경") : If s그리드설정.Trim = "" Then s그리드설정 = is대분류편집중 : cfg("WS_ITEM.그리드환경", s그리드설정)
 
       ' Missing or zero row heights fall back to 20. Example: "000" gives 20, "025" gives 25.
       p = 1 : x1 = drVAL(SUBS(s그리드설정, p, 3)) : x1 = IntIF(x1 < 1, 20, x1) : i품목행높이 = x1

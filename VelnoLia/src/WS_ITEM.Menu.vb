@@ -132,7 +132,7 @@ Partial Public Class WS_ITEM
 
 
     Private Sub WS_ITEM_재고_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm품목연간거래현황.Click
-        If lstItem.RowCount > 0 Then Now품목코드 = CInt(lstItem.Cells(lstItem.ActiveRowIndex, asot.pos("품목코드", True, True)).Value) Else Now품목코드 = 0
+        If lstItem.RowCount > 0 Then Now품목코드 = CInt(lstItem.Cells(lstItem.ActiveRowIndex, fpu품목.pos("품목코드", True, True)).Value) Else Now품목코드 = 0
         If Now품목코드 = 0 Then MsgBox("품목을 선택하세요") : Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
@@ -271,7 +271,7 @@ Partial Public Class WS_ITEM
     End Sub
 
     Private Sub ctm재료별제품소속현황_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctm재료별제품소속현황.Click
-        If lstItem.RowCount > 0 Then Now품목코드 = CInt(lstItem.Cells(lstItem.ActiveRowIndex, asot.pos("품목코드", True, True)).Value) Else Now품목코드 = 0
+        If lstItem.RowCount > 0 Then Now품목코드 = CInt(lstItem.Cells(lstItem.ActiveRowIndex, fpu품목.pos("품목코드", True, True)).Value) Else Now품목코드 = 0
         If Now품목코드 = 0 Then MsgBox("품목을 선택하세요") : Exit Sub
         Me.Cursor = Cursors.WaitCursor
         Dim fm As New SOYO("1", Now품목코드, 7)
