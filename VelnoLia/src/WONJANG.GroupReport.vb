@@ -37,15 +37,15 @@ Partial Public Class WONJANG
 
         ' Opened only after rows are known to exist. The same connection serves the CDatePrice
         ' object and every yearly query, and it is closed after the row loop.
-        asde = New OleDbConnection(config.ConnStr)
-        asde.Open()
+        cn조회 = New OleDbConnection(config.ConnStr)
+        cn조회.Open()
 
         ' ascf receives the open connection plus asak and asal, and it is passed to F원가마진계산 for each
         ' kept row, so it must be created before the loop.
-        ascf = New CDatePrice(asde, asak, asal)
+        ascf = New CDatePrice(cn조회, asak, asal)
 
         ' One command is reused for every yearly query; only its CommandText changes.
-        Dim asdc As OleDb.OleDbCommand = asde.CreateCommand()
+        Dim asdc As OleDb.OleDbCommand = cn조회.CreateCommand()
 
         Dim i As Integer
         Dim yyyy As Integer
@@ -222,7 +222,7 @@ Partial Public Class WONJANG
                             asdr = asdc.ExecuteReader()
                         Catch ex As Exception
                             MsgBox(ex.Message)
-                            asde.Close()
+                            cn조회.Close()
                             Cursor = System.Windows.Forms.Cursors.Arrow
                             Exit Sub
                         End Try
@@ -310,7 +310,7 @@ Partial Public Class WONJANG
             End With
         Next
         ' Closed after all rows; no query runs after this point.
-        asde.Close()
+        cn조회.Close()
 
         If Dlst.Count = 0 Then
             F작업중설정(False) : Cursor = System.Windows.Forms.Cursors.Arrow : Exit Sub

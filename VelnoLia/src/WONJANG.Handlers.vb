@@ -126,18 +126,18 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
         rd매입장_CheckedChanged(sender, e)
     End Sub
     ''' <summary>
-    ''' Recomputes the book kind asay from the radio buttons and the checked accounts, and sets the
-    ''' window title. asay is -1 for sales, -2 for purchase, -3 for all accounts, -4 for the pair at
+    ''' Recomputes the book kind i장부구분 from the radio buttons and the checked accounts, and sets the
+    ''' window title. i장부구분 is -1 for sales, -2 for purchase, -3 for all accounts, -4 for the pair at
     ''' list indices 6 and 7, 0 for none, and otherwise the two leading digits of the single checked
-    ''' item. bt양식변경_Click relies on asay to pick a layout.
+    ''' item. bt양식변경_Click relies on i장부구분 to pick a layout.
     ''' </summary>
     Private Sub rd매입장_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rd매입장.CheckedChanged, rd매출장.CheckedChanged, rd기타.CheckedChanged, ck전체계정.CheckedChanged, ck현금대체합산.CheckedChanged
         Dim index As Integer
-        ' Empties asag so AADD rebuilds it from the current checks instead of appending to the
+        ' Empties a선택계정 so AADD rebuilds it from the current checks instead of appending to the
         ' previous selection.
-        ReDim asag(-1)
+        ReDim a선택계정(-1)
         For Each index In lst계정.CheckedIndices
-            AADD(asag, index)
+            AADD(a선택계정, index)
         Next
         gb관리비.Enabled = True
         ck전체계정.Enabled = rd기타.Checked
@@ -154,22 +154,22 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
             rd매입장.Enabled = False
             rd기타.Enabled = False
             lst계정.Enabled = False
-            asay = -3
+            i장부구분 = -3
             Me.Text = "[전체계정]"
         ElseIf rd매출장.Checked Then
             lst계정.Enabled = False
             Me.Text = "[매출장]"
-            asay = -1
+            i장부구분 = -1
         ElseIf rd매입장.Checked Then
             lst계정.Enabled = False
             Me.Text = "[매입장]"
-            asay = -2
-        ElseIf asag.Length = 1 Then
+            i장부구분 = -2
+        ElseIf a선택계정.Length = 1 Then
             lst계정.Enabled = True
-            ' The first two characters of the checked item become asay, so an item starting "07"
-            ' gives 7. KARR is then indexed with asay - 1.
-            asay = Val(drLEFT(lst계정.Items(asag(0)), 2))
-            Select Case asay
+            ' The first two characters of the checked item become i장부구분, so an item starting "07"
+            ' gives 7. KARR is then indexed with i장부구분 - 1.
+            i장부구분 = Val(drLEFT(lst계정.Items(a선택계정(0)), 2))
+            Select Case i장부구분
                 Case 99
                     Me.Text = "[상장]"
                 Case 98
@@ -178,20 +178,20 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
                     If ck현금대체합산.Checked Then
                         Me.Text = "[현금대체합산]"
                     Else
-                        Me.Text = "[" & prtSUBS(KARR(asay - 1), 4, 8) & "계정+대체]"
+                        Me.Text = "[" & prtSUBS(KARR(i장부구분 - 1), 4, 8) & "계정+대체]"
                     End If
                 Case Else
-                    Me.Text = "[" & prtSUBS(KARR(asay - 1), 4, 8) & "계정]"
+                    Me.Text = "[" & prtSUBS(KARR(i장부구분 - 1), 4, 8) & "계정]"
             End Select
-        ElseIf asag.Length = 2 AndAlso ASCAN(asag, 6) > -1 AndAlso ASCAN(asag, 7) > -1 Then
-            asay = -4
+        ElseIf a선택계정.Length = 2 AndAlso ASCAN(a선택계정, 6) > -1 AndAlso ASCAN(a선택계정, 7) > -1 Then
+            i장부구분 = -4
             Me.Text = "[계정+대체]"
-        ElseIf asag.Length > 1 Then
-            asay = -3
+        ElseIf a선택계정.Length > 1 Then
+            i장부구분 = -3
             Me.Text = "[전체계정]"
             gb관리비.Enabled = False
         Else
-            asay = 0
+            i장부구분 = 0
             Me.Text = "[계정과목에러]"
         End If
         ' Runs after the branches, so a disable from the multi-account case survives, and the
@@ -209,15 +209,15 @@ Partial Public Class WONJANG : Inherits System.Windows.Forms.Form
     ''' </summary>
     Private Sub bt양식변경_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt양식변경.Click
         Dim formNo As Integer
-        If asay = 13 Then
+        If i장부구분 = 13 Then
             formNo = 13
-        ElseIf asay = 21 Then
+        ElseIf i장부구분 = 21 Then
             formNo = 14
-        ElseIf asay = -1 Then
+        ElseIf i장부구분 = -1 Then
             formNo = 12
-        ElseIf asay = -2 Then
+        ElseIf i장부구분 = -2 Then
             formNo = 40
-        ElseIf asay = 7 Or asay = 8 Or asay = -4 Then
+        ElseIf i장부구분 = 7 Or i장부구분 = 8 Or i장부구분 = -4 Then
             formNo = 41
         Else
             Select Case cb양식.SelectedIndex

@@ -68,8 +68,8 @@ Partial Public Class WONJANG
             ascs = " AND K.사원 = " & i선택사원코드 & " AND F.품목 = " & i선택품목코드 & " "
         End If
 
-        asde = New OleDbConnection(config.ConnStr)
-        asde.Open()
+        cn조회 = New OleDbConnection(config.ConnStr)
+        cn조회.Open()
 
         F마스터조건범위코드읽기()
 
@@ -101,20 +101,20 @@ Partial Public Class WONJANG
         Else
             '<<TOP 007 sql코드 정렬순서 마스터 조건 범위>>
             Dim s계정전표 As String
-            If asay = -4 Or ck현금대체합산.Checked Then
+            If i장부구분 = -4 Or ck현금대체합산.Checked Then
                 s계정전표 = "K.계정=8 OR K.계정=15"
-            ElseIf asay = 7 Then
+            ElseIf i장부구분 = 7 Then
                 s계정전표 = "K.계정=7"
             Else
                 s계정전표 = "K.계정=0"
             End If
-            asah = CInt(drRIGHT(cb관리비.Text, 3))
+            i관리비계정 = CInt(drRIGHT(cb관리비.Text, 3))
             If rd관리비선택.Checked AndAlso Not ck현금대체합산.Checked Then
-                s계정전표 = s계정전표 & " OR K.계정=" & asah & " OR K.상대계정=" & asah
+                s계정전표 = s계정전표 & " OR K.계정=" & i관리비계정 & " OR K.상대계정=" & i관리비계정
             Else
                 s계정전표 = s계정전표 + " OR K.계정=254 OR K.상대계정=254"
             End If
-            Select Case asay
+            Select Case i장부구분
                 Case 0
                     F작업중설정(False)
                     SIGN("최상위 계정을 연속조회 대상 계정에서 제외합니다", 2, "연속조회", True, False, True)
@@ -134,8 +134,8 @@ Partial Public Class WONJANG
                     End If
                 Case -3
                     sub조인조건 = "AND ( "
-                    For i = 0 To asag.Length - 1
-                        i계정 = CInt(Val(drLEFT(lst계정.Items(asag(i)), 2)))
+                    For i = 0 To a선택계정.Length - 1
+                        i계정 = CInt(Val(drLEFT(lst계정.Items(a선택계정(i)), 2)))
                         If Not sub조인조건 = "AND ( " Then
                             sub조인조건 = sub조인조건 & " OR "
                         End If
@@ -154,55 +154,55 @@ Partial Public Class WONJANG
                     sub조인조건 &= ")"
                 Case -4, 7, 8 ' -4 는 현금 + 대체
                     sub조인조건 = s계정전표
-                    If ck현금대체합산.Checked Then asay = -4
+                    If ck현금대체합산.Checked Then i장부구분 = -4
                 Case 33
                     sub조인조건 = "AND K.계정 = 1 OR K.계정 = 25"
                 Case 34
                     sub조인조건 = "AND K.계정 = 18 OR K.계정 = 26"
                 Case Else
-                    If ck제조전표부품표시.Checked And (asay = 15 Or asay = 16 Or asay = 20) Then
-                        If asay = 15 Then
-                            sub조인조건 = "AND ( K.계정 = " & asay & " OR K.계정 = 98 ) "
+                    If ck제조전표부품표시.Checked And (i장부구분 = 15 Or i장부구분 = 16 Or i장부구분 = 20) Then
+                        If i장부구분 = 15 Then
+                            sub조인조건 = "AND ( K.계정 = " & i장부구분 & " OR K.계정 = 98 ) "
                             asdc = True
                         Else
-                            sub조인조건 = "AND ( K.계정 = " & asay & " OR K.계정 = 99 ) "
+                            sub조인조건 = "AND ( K.계정 = " & i장부구분 & " OR K.계정 = 99 ) "
                             asdd = True
                         End If
                     Else
-                        sub조인조건 = "AND K.계정 = " & asay & " "
+                        sub조인조건 = "AND K.계정 = " & i장부구분 & " "
                     End If
             End Select
         End If
         '<<STOP 007 sql코드 정렬순서 마스터 조건 범위>>
         sql내역 = "SELECT DISTINCT 내역 FROM 원장2005 K WHERE K.일자 BETWEEN '" & YEAR4(asak) & "' AND '" & YEAR4(asal) & "' "
-        asdf = New OleDbDataAdapter(sql내역, asde)
+        asdf = New OleDbDataAdapter(sql내역, cn조회)
         asch = New DataTable
         asdf.Fill(asch)
         Dim sql컬럼합 As String
 
         sql컬럼합 = ""
         If ck전체.Checked Then
-            asar = ""
+            s합계조건 = ""
         Else
             If ck단가.Checked Then
                 sql컬럼합 = sql컬럼합 & "+sum(K.단가)=" & drVAL(tb단가.Text, True)
-                asar = "SUM(K.단가) = " & TRA(Val(tb단가.Text), "", "", -1, -1)
+                s합계조건 = "SUM(K.단가) = " & TRA(Val(tb단가.Text), "", "", -1, -1)
             End If
             If ck수량.Checked Then
                 sql컬럼합 = sql컬럼합 & "+sum(K.수량)=" & drVAL(tb수량.Text, True)
-                asar = "SUM(K.수량) = " & TRA(Val(tb수량.Text), "", "", -1, -1)
+                s합계조건 = "SUM(K.수량) = " & TRA(Val(tb수량.Text), "", "", -1, -1)
             End If
             If ck금액.Checked Then
                 sql컬럼합 = sql컬럼합 & "+sum(K.금액)=" & drVAL(tb금액.Text, True)
-                asar = "SUM(K.금액) = " & TRG(Val(tb금액.Text), "", "")
+                s합계조건 = "SUM(K.금액) = " & TRG(Val(tb금액.Text), "", "")
             End If
             If ckVAT.Checked Then
                 sql컬럼합 = sql컬럼합 & "+sum(K.부가세)=" & drVAL(tb부가세.Text, True)
-                asar = "SUM(K.부가세) = " & TRA(drVAL(tb부가세.Text, True), "", "", -1, -1)
+                s합계조건 = "SUM(K.부가세) = " & TRA(drVAL(tb부가세.Text, True), "", "", -1, -1)
             End If
             If ck적요.Checked And tb적요.Text.Trim.Length > 0 Then
                 sql컬럼합 = sql컬럼합 & " AND '*'+K.적요 like '%*" & tb적요.Text.Trim.Replace("'", "''") & "%'"
-                asar = "CHKS(F.적요)=" & tb적요.Text.Trim
+                s합계조건 = "CHKS(F.적요)=" & tb적요.Text.Trim
                 Dim sample As String = tb적요.Text.Trim
                 Dim sql적요 As String = ""
                 asch.DefaultView.RowFilter = Nothing
@@ -224,23 +224,23 @@ Partial Public Class WONJANG
             End If
             If ck단가0.Checked Then
                 sql컬럼합 &= " AND K.단가=0"
-                asar = "K.단가 = 0"
+                s합계조건 = "K.단가 = 0"
             End If
             If ck부가0아님.Checked Then
                 sql컬럼합 &= " AND K.부가세<>0"
-                asar = "K.부가세 <> 0"
+                s합계조건 = "K.부가세 <> 0"
             End If
             If ck로트.Checked And tb로트.Text.Trim.Length > 0 Then
                 sql컬럼합 &= " AND K.로트='" & tb로트.Text.Trim.Replace("'", "''") & "' "
-                asar = "K.로트 = " & tb로트.Text.Trim
+                s합계조건 = "K.로트 = " & tb로트.Text.Trim
             End If
             If ck수량마이너스.Checked Then
                 sql컬럼합 &= " AND K.수량<0"
-                asar = "K.수량 < 0"
+                s합계조건 = "K.수량 < 0"
             End If
             If ck수량플러스.Checked Then
                 sql컬럼합 &= " AND K.수량>0"
-                asar = "K.수량 > 0"
+                s합계조건 = "K.수량 > 0"
             End If
 
             If sql컬럼합 = "" Then
@@ -274,9 +274,9 @@ Partial Public Class WONJANG
         End If
 
         If ascg.is지점고정 Then
-            ascg.F사원_거래처검색(asde, New Integer() {config.x지점고정}, False)
+            ascg.F사원_거래처검색(cn조회, New Integer() {config.x지점고정}, False)
         ElseIf arws >= 2 Then
-            ascg.F사원_거래처검색(asde, arwt, True)
+            ascg.F사원_거래처검색(cn조회, arwt, True)
         End If
 
         ascw = New DataTable
@@ -297,11 +297,11 @@ Partial Public Class WONJANG
                     "S.번호,S.비밀번호,S.결재자번호,S.소속,S.사원명,S.사원사번 FROM " & sql원장
                 sql = sql원장 & " LEFT OUTER JOIN 원장" & cYY(i) & " O ON K.전표 = O.전표 AND K.순번 = O.순번 WHERE K.일자 BETWEEN '" & asak & "' AND '" & asal & "' " & sub조인조건 & sql컬럼합 & ascs & " ORDER BY K.일자 " & sql정렬외부
 
-                asdf = New OleDbDataAdapter(sql, asde)
+                asdf = New OleDbDataAdapter(sql, cn조회)
                 Try
                     asdf.Fill(ascw)
                 Catch ex As Exception
-                    asde.Close()
+                    cn조회.Close()
                     F작업중설정(False)
                     Cursor = Cursors.Arrow
                     MsgBox(ex.Message)
@@ -316,11 +316,11 @@ Partial Public Class WONJANG
                 ") AS K WHERE ( K.일자 BETWEEN '" & asak & "' AND '" & asal & "' " & STRT(sub조인조건, "K.", "") & _
                 ") ) AS U LEFT OUTER JOIN 품목 F ON U.품목 = F.품목 LEFT OUTER JOIN 거래처 A ON U.거래처A = A.코드 LEFT OUTER JOIN 거래처 B ON U.거래처B = B.코드 LEFT OUTER JOIN 거래처 C ON U.거래처C = C.코드 LEFT OUTER JOIN 사원 S ON U.사원 = S.코드 WHERE ( 0<1 " & _
                 sql컬럼합 & ascs & " ) ORDER BY U.일자 " & sql정렬외부
-            asdf = New OleDbDataAdapter(sql, asde)
+            asdf = New OleDbDataAdapter(sql, cn조회)
             Try
                 asdf.Fill(ascw)
             Catch ex As Exception
-                asde.Close()
+                cn조회.Close()
                 F작업중설정(False)
                 Cursor = Cursors.Arrow
                 MsgBox(ex.Message)
@@ -330,27 +330,27 @@ Partial Public Class WONJANG
 
         If rd매출장.Checked AndAlso ck동일품명합산_brinoVia.Checked Then '<<TOP 2010 04 07>>
             If Not config.MAINWORK = "CJA" And cb출고대장_동일품명규격화.SelectedIndex = 0 Then
-                asde.Close()
+                cn조회.Close()
                 asgl()
                 Cursor = Cursors.Arrow
                 Exit Sub
             ElseIf MainUt.VIPnew유료(False) And cb출고대장_동일품명규격화.SelectedIndex = 1 Then
-                asde.Close()
+                cn조회.Close()
                 asgm()
                 Cursor = Cursors.Arrow
                 Exit Sub
             ElseIf Not config.MAINWORK = "GEBIA" And cb출고대장_동일품명규격화.SelectedIndex = 2 Then
-                asde.Close()
+                cn조회.Close()
                 F처방명세서인쇄()
                 Cursor = Cursors.Arrow
                 Exit Sub
             ElseIf Not config.MAINWORK = "RINN" And cb출고대장_동일품명규격화.SelectedIndex = 3 Then
-                asde.Close()
+                cn조회.Close()
                 asgh()
                 Cursor = Cursors.Arrow
                 Exit Sub
             ElseIf Not config.MAINWORK = "RINN" And cb출고대장_동일품명규격화.SelectedIndex = 4 Then
-                asde.Close()
+                cn조회.Close()
                 asgj()
                 Cursor = Cursors.Arrow
                 Exit Sub
@@ -602,11 +602,11 @@ Partial Public Class WONJANG
                 End If
             End If
 
-            If asay = -4 Then '장부금액 + 관리비 일때 - 쿼리로 조회되는 것은 항목만 정리되는 것이다 계정별 정리와 관련해서는 아래에서 다시한다
+            If i장부구분 = -4 Then '장부금액 + 관리비 일때 - 쿼리로 조회되는 것은 항목만 정리되는 것이다 계정별 정리와 관련해서는 아래에서 다시한다
                 If ASCAN(New Integer() {11, 12, 29, 30}, i계정) > -1 Then
                     If rd관리비선택.Checked Then
-                        If d행수량 = ILUTIL.BI계정변환(asah, False) Or d행단가 = ILUTIL.BI계정변환(asah, False) Then
-                        ElseIf ILUTIL.BI계정변환(asah, False) = 253 And (i계정 = 11 Or i계정 = 12) And arwi <> 0 Then
+                        If d행수량 = ILUTIL.BI계정변환(i관리비계정, False) Or d행단가 = ILUTIL.BI계정변환(i관리비계정, False) Then
+                        ElseIf ILUTIL.BI계정변환(i관리비계정, False) = 253 And (i계정 = 11 Or i계정 = 12) And arwi <> 0 Then
                         Else
                             tf = False
                         End If
@@ -619,7 +619,7 @@ Partial Public Class WONJANG
                     End If
                 End If
                 If ASCAN(New Integer() {7, 8}, i계정) > -1 AndAlso rd관리비선택.Checked Then
-                    If d행수량 = asah Then
+                    If d행수량 = i관리비계정 Then
                     Else
                         tf = False
                     End If
@@ -825,7 +825,7 @@ Partial Public Class WONJANG
         Next
 
         If arwu.Count = 0 Then
-            asde.Close()
+            cn조회.Close()
             F작업중설정(False)
             If sqlCONDI외부 <> "" Then
                 MsgBox("전표작성수식에 맞는 전표조건을 조합할 수 없습니다." & vbCrLf & "① 다시 작성 요망", MsgBoxStyle.Information, "고급수식조건 오류")
@@ -837,19 +837,19 @@ Partial Public Class WONJANG
         End If
 
         If ck이력제.Checked AndAlso cb이력제.SelectedIndex = 2 Then
-            asew(asde)
+            asew(cn조회)
             F작업중설정(False)
             Cursor = Cursors.Arrow
             Exit Sub
         ElseIf ck이력제.Checked AndAlso (cb이력제.SelectedIndex = 1 Or cb이력제.SelectedIndex = 6 Or cb이력제.SelectedIndex = 7) Then
 
         ElseIf ck이력제.Checked AndAlso cb이력제.SelectedIndex = 5 Then
-            asev(asde)
+            asev(cn조회)
             F작업중설정(False)
             Cursor = Cursors.Arrow
             Exit Sub
         ElseIf ck이력제.Checked AndAlso cb이력제.SelectedIndex >= 3 AndAlso cb이력제.SelectedIndex <= 5 Then
-            asex(asde)
+            asex(cn조회)
             F작업중설정(False)
             Cursor = Cursors.Arrow
             Exit Sub
@@ -863,23 +863,23 @@ Partial Public Class WONJANG
         Dim cc As Integer
         Dim 양식 As String
         Dim 양식base환경, 양식번호환경 As String
-        If asay = 13 Then
+        If i장부구분 = 13 Then
             양식 = cfgRead("보낼환경", "", "")
             양식번호환경 = "보낼양식번호"
             양식base환경 = "보낼환경"
-        ElseIf asay = 21 Then
+        ElseIf i장부구분 = 21 Then
             양식 = cfgRead("되돌릴환경", "", "")
             양식번호환경 = "되돌릴양식번호"
             양식base환경 = "되돌릴환경"
-        ElseIf asay = -1 Then
+        ElseIf i장부구분 = -1 Then
             양식 = cfgRead("최상위환경", "", "")
             양식번호환경 = "최상위양식번호"
             양식base환경 = "최상위환경"
-        ElseIf asay = -2 Then
+        ElseIf i장부구분 = -2 Then
             양식 = cfgRead("상위환경", "", "")
             양식번호환경 = "상위양식번호"
             양식base환경 = "상위환경"
-        ElseIf asay = 7 Or asay = 8 Or asay = -4 Then
+        ElseIf i장부구분 = 7 Or i장부구분 = 8 Or i장부구분 = -4 Then
             양식 = cfgRead("관리비환경", "", "")
             양식번호환경 = "관리비양식번호"
             양식base환경 = "관리비환경"
@@ -926,7 +926,7 @@ Partial Public Class WONJANG
         칼럼수 = CInt(drVAL(SUBS(양식, 1, 2), True))
 
         If FreeFormUtil.CHK_FORM(칼럼수, ar품목fm.GetUpperBound(0), 양식, "") = False Then
-            asde.Close()
+            cn조회.Close()
             Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -985,7 +985,7 @@ Partial Public Class WONJANG
         If p외부제목SubTitle = "" Then
             frm출력.SubTitle = New String() {
                 YEAR4(asak) & " ~ " & YEAR4(asal),
-                str지점 & " " & StrIF(asay = 7 Or asay = 8 Or asay = -4, " " & StrIF(rd관리비선택.Checked, BISTR(asah, 1, 0, ""), " "), "") & " " & asar,
+                str지점 & " " & StrIF(i장부구분 = 7 Or i장부구분 = 8 Or i장부구분 = -4, " " & StrIF(rd관리비선택.Checked, BISTR(i관리비계정, 1, 0, ""), " "), "") & " " & s합계조건,
                 s거래처범위 & " ~ " & s사원범위 & " " & s품목범위}
         Else
             frm출력.SubTitle = New String() {p외부제목SubTitle}
@@ -996,13 +996,13 @@ Partial Public Class WONJANG
         frm출력.fpS.RowCount = 0
 
         If util.HSCAN(frm출력.spFIELD, "미수잔고증가") > -1 Or util.HSCAN(frm출력.spFIELD, "미수잔고") > -1 Or util.HSCAN(frm출력.spFIELD, "자기지점미수누적") > -1 Then
-            ascf = New CDatePrice(asde, asak, asal)
+            ascf = New CDatePrice(cn조회, asak, asal)
         End If
 
         If frm출력.pos체크("거래처전용", False) > -1 Then
             '버그 WHERE ( F.거래처 IN ( 1, 2, 3 ) ) AND ( F.거래처 IN ( 1, 9, 5 ) ) 으로 인해
             '같은 거래처로 조회됨다 이 스크립트 조건의 유일한 거래처지정임다
-            asdf = New OleDbDataAdapter("SELECT 코드, 지점 FROM 거래처", asde)
+            asdf = New OleDbDataAdapter("SELECT 코드, 지점 FROM 거래처", cn조회)
             dt거래처 = New DataTable
             asdf.Fill(dt거래처)
             dt거래처.DefaultView.Sort = "코드"
@@ -1020,11 +1020,11 @@ Partial Public Class WONJANG
             frm출력.fpS.RowCount += 1
             i = frm출력.fpS.RowCount - 1
 
-            F원장행채우기(asde, i)
+            F원장행채우기(cn조회, i)
 
             i현재행 += 1
         End While
-        asde.Close()
+        cn조회.Close()
 
         If ck이력제.Checked AndAlso (cb이력제.SelectedIndex = 1 Or cb이력제.SelectedIndex = 6) Then
             If config.svFJEJO = 2 Then

@@ -246,8 +246,8 @@ NEXTPROG:
         CFG(foFOXA70, 원래FPART)
         CFG(foFOXA71, 원래FPART설정)
         ' Aborting here keeps a running report from continuing after the form is gone.
-        If arwo IsNot Nothing Then
-            arwo.Abort()
+        If th조회 IsNot Nothing Then
+            th조회.Abort()
         End If
 NEXTPROG:
     End Sub
@@ -296,7 +296,7 @@ NEXTPROG:
         If bt종료.Text.Trim = foFOXA72 Then
             Me.Close()
         Else
-            arwo.Abort()
+            th조회.Abort()
             F작업중설정(False)
         End If
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class WONJANG
 
     ''' <summary>
     ''' Brings the screen in line with the loaded options: the management-cost combo and the book
-    ''' kind (asay) with the window title, as their handlers do on a change.
+    ''' kind (i장부구분) with the window title, as their handlers do on a change.
     ''' </summary>
     Private Sub 화면설정(ByVal a As Object, ByVal b As System.EventArgs)
         rd관리비선택_CheckedChanged(a, b)

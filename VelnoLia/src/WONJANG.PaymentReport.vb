@@ -45,10 +45,10 @@ Partial Public Class WONJANG
 		
 		Dim asgjcmd As OleDbCommand
 		
-		asde = New OleDbConnection(config.ConnStr)
-		asde.Open()
+		cn조회 = New OleDbConnection(config.ConnStr)
+		cn조회.Open()
 		
-		asgjcmd = asde.CreateCommand
+		asgjcmd = cn조회.CreateCommand
 		
 		Dim asgjyy As Integer
 		
@@ -287,7 +287,7 @@ Partial Public Class WONJANG
 			End With
 		Next
 		
-		asde.Close()
+		cn조회.Close()
 		
 		If asgjary1.Count = 0 Then
 			F작업중설정(False)

@@ -105,14 +105,14 @@ Partial Public Class WONJANG
 
         ' This connection serves every yearly history query and stays open until the record loop
         ' ends.
-        asde = New OleDbConnection(config.ConnStr)
-        asde.Open()
+        cn조회 = New OleDbConnection(config.ConnStr)
+        cn조회.Open()
 
         '약값조회
-        ascf = New CDatePrice(asde, asak, asal)
+        ascf = New CDatePrice(cn조회, asak, asal)
 
         ' One command object is reused for every query, and only its CommandText changes.
-        cmd = asde.CreateCommand
+        cmd = cn조회.CreateCommand
 
         For r = 0 To ascw.DefaultView.Count - 1
 
@@ -269,7 +269,7 @@ Partial Public Class WONJANG
 
                     Catch ex As Exception
                         MsgBox(ex.Message)
-                        asde.Close()
+                        cn조회.Close()
                         Me.Cursor = Cursors.Arrow
                         Return
                     End Try
@@ -302,7 +302,7 @@ Partial Public Class WONJANG
                     Loop
                     Catch
                         drx.Close()
-                        asde.Close()
+                        cn조회.Close()
                         Me.Cursor = Cursors.Arrow
                         Throw
                     End Try
@@ -343,7 +343,7 @@ Partial Public Class WONJANG
 
         ' No database access happens after this point. Everything below works only on the strings
         ' collected in as인쇄.
-        asde.Close()
+        cn조회.Close()
 
         ' If every row was rejected, the method leaves the same way as for an empty view.
         If as인쇄.Count = 0 Then

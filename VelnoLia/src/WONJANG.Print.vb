@@ -38,7 +38,7 @@ Partial Public Class WONJANG
 	' 거래처목록,사원목록,품목목록조회시 조회속도를 최대한 빠르게 하기위해 
 	' 각목록조회 SQL을 비동시적으로 날려서 조회시간을 단축
 	''---------------------------------------------------------------------------------------
-	Private arwo As System.Threading.Thread
+	Private th조회 As System.Threading.Thread
 	Dim arws As Integer
 	Dim arwt() As Integer
 
@@ -84,8 +84,8 @@ Partial Public Class WONJANG
 		frm출력 = New frmPRINT
 		config.al독립폼.Add(New Object() {frm출력, ""})
 		If p외부제목 = "" Then
-			arwo = New System.Threading.Thread(AddressOf aset)
-			arwo.Start()
+			th조회 = New System.Threading.Thread(AddressOf aset)
+			th조회.Start()
 		Else
 			aset()
 		End If
@@ -106,7 +106,7 @@ Partial Public Class WONJANG
 	Dim dt품목 As System.Data.DataTable
 	Dim dt사원 As System.Data.DataTable
 
-	Dim asde As OleDbConnection
+	Dim cn조회 As OleDbConnection
 	Dim asdf As OleDbDataAdapter
 
 	Public Function F마스터조건범위코드읽기() As Boolean
@@ -137,13 +137,13 @@ Partial Public Class WONJANG
 				a거래처쿼리문 = "" + a거래처정렬코드
 			End If
 
-			asdf = New OleDbDataAdapter(a거래처쿼리문, asde)
+			asdf = New OleDbDataAdapter(a거래처쿼리문, cn조회)
 			asdf.Fill(dt거래처)
 
 			dt거래처.DefaultView.Sort = "tcode"
 
 			If is거래처전체 = False And dt거래처.Rows.Count = 0 Then
-				asde.Close()
+				cn조회.Close()
 
 				F작업중설정(False)
 				Me.Cursor = Cursors.Arrow
@@ -168,14 +168,14 @@ Partial Public Class WONJANG
 				a사원쿼리문 = "" + a사원정렬코드
 			End If
 
-			asdf = New OleDbDataAdapter(a사원쿼리문, asde)
+			asdf = New OleDbDataAdapter(a사원쿼리문, cn조회)
 			asdf.Fill(dt사원)
 		End If
 
 		dt사원.DefaultView.Sort = "tcode"
 
 		If is사원전체 = False And dt사원.Rows.Count = 0 Then
-			asde.Close()
+			cn조회.Close()
 
 			F작업중설정(False)
 			Me.Cursor = Cursors.Arrow
@@ -212,13 +212,13 @@ Partial Public Class WONJANG
 			End If
 		End If
 
-		asdf = New OleDbDataAdapter(a품목쿼리문, asde)
+		asdf = New OleDbDataAdapter(a품목쿼리문, cn조회)
 		asdf.Fill(dt품목)
 
 		dt품목.DefaultView.Sort = "tcode"
 
 		If dt품목.Rows.Count = 0 Then
-			asde.Close()
+			cn조회.Close()
 
 			F작업중설정(False)
 			Me.Cursor = Cursors.Arrow

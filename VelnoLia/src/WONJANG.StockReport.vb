@@ -30,9 +30,9 @@ Partial Public Class WONJANG
 
         ' One connection and one command serve every row's queries. The connection is closed after
         ' the row loop.
-        asde = New OleDb.OleDbConnection(config.ConnStr)
-        asde.Open() : ascf = New CDatePrice(asde, asak, asal)
-        cmd = asde.CreateCommand()
+        cn조회 = New OleDb.OleDbConnection(config.ConnStr)
+        cn조회.Open() : ascf = New CDatePrice(cn조회, asak, asal)
+        cmd = cn조회.CreateCommand()
         For j = 0 To ascw.DefaultView.Count - 1 'ROW
             row = ascw.DefaultView(j)
             arwk = row("dd加") : s전표 = row("品ipd")
@@ -148,7 +148,7 @@ Partial Public Class WONJANG
                     Loop : reader.Close()
                     Catch ex
                         If reader IsNot Nothing Then reader.Close()
-                        asde.Close() : F작업중설정(False) : Cursor = Cursors.Arrow
+                        cn조회.Close() : F작업중설정(False) : Cursor = Cursors.Arrow
                         MsgBox(ex.Message) : Return
                     End Try
 
@@ -170,7 +170,7 @@ Partial Public Class WONJANG
                 arr2.Add(strL)
             End If : row = Nothing
         Next
-        asde.Close()
+        cn조회.Close()
         If arr2.Count = 0 Then F작업중설정(False) : Cursor = Cursors.Arrow : Exit Sub
         ' Records are sorted as whole strings, so the leading sort prefix decides the row order
         ' and brings the same group together.

@@ -115,13 +115,13 @@ Partial Public Class WONJANG
     ''' <summary>
     ''' An integer array that, like arwt, must be allocated before use.
     ''' </summary>
-    Private asag As Integer()
-    Private asah As Integer
+    Private a선택계정 As Integer()
+    Private i관리비계정 As Integer
     Private asai As Boolean
     Private asao As String
     Private asap As String
     Private asaq As String
-    Private asar As String
+    Private s합계조건 As String
     Private asas As Integer
     Private asat As Integer
     Private asau As Integer

@@ -28,7 +28,7 @@ Partial Public Class WONJANG
     Private aryw As ArrayList
     Private arzw As ArrayList
     Private asac As ArrayList
-    Private asay As Integer
+    Private i장부구분 As Integer
     ''' <summary>
     ''' asbf, asbm and asbt are running totals. Every row adds d마진 to all three and nothing here
     ''' resets them, so they keep growing across rows.
@@ -263,7 +263,7 @@ Partial Public Class WONJANG
             d출력수량 = 0
             d출력단가 = 0
             F합계누적()
-        ElseIf i계정 = 7 Or i계정 = 8 Or asay = -4 Then
+        ElseIf i계정 = 7 Or i계정 = 8 Or i장부구분 = -4 Then
 
             If i계정 = 7 Or i계정 = 8 Then
                 '계약변경인 경우
