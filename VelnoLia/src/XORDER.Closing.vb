@@ -8,8 +8,8 @@ Partial Public Class XORDER
     Private s화면설정 As String
     Private auts As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("auts")
     Private s온라인수주폭설정 As String
-    Private auul As Boolean
-    Private auum As Boolean
+    Private is단가환산 As Boolean
+    Private is검수량기록 As Boolean
 #End Region
     Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Resetting the window state first makes Height, Width, Top and Left report the normal
@@ -53,12 +53,12 @@ Partial Public Class XORDER
         End If
 
         st += util.drSTR(CDec(Me.cb온라인수주.SelectedIndex), 1)
-        st += util.StrIF(auul, "1", "0")
+        st += util.StrIF(is단가환산, "1", "0")
         st += util.StrIF(Me.ctm검색기간기억.Checked, "1", "0")
         st += util.DTOC(Me.dt1.Value, False, 0)
         st += util.DTOC(Me.dt2.Value, False, 0)
         st += util.drSTR(CDec(Me.cb정렬.SelectedIndex), 2)
-        st += util.StrIF(auum, "1", "0")
+        st += util.StrIF(is검수량기록, "1", "0")
 
         ' This is the same change check as above, made against s온라인수주폭설정.
         If s온라인수주폭설정 <> st Then util.cfg(auts, st)

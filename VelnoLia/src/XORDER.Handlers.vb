@@ -18,10 +18,10 @@ Partial Public Class XORDER
         For i = 0 To fpS.RowCount - 1
             ' Stops at the first checked row whose linked invoice already has a positive amount in
             ' 진행. In that case nothing is updated, even for rows already collected in ar.
-            If fpS.Cells(i, auua.pos("확", True, True)).Value = True Then
-                출고처 = fpS.Cells(i, auua.pos("출고처", True, True)).Text
-                iROW = CInt(fpS.Cells(i, auua.pos("주번", True, True)).Text)
-                대출금 = drVAL(fpS.Cells(i, auua.pos("송장출고금", True, True)).Text, True)
+            If fpS.Cells(i, fpu주문.pos("확", True, True)).Value = True Then
+                출고처 = fpS.Cells(i, fpu주문.pos("출고처", True, True)).Text
+                iROW = CInt(fpS.Cells(i, fpu주문.pos("주번", True, True)).Text)
+                대출금 = drVAL(fpS.Cells(i, fpu주문.pos("송장출고금", True, True)).Text, True)
                 If 대출금 > 0 Then
                     ocmd.CommandText = "select 진행 from 파일주문 where 상호=? and 주번=?"
                     ocmd.Parameters.Clear()
@@ -110,9 +110,9 @@ Partial Public Class XORDER
     Private Sub F행색칠(ByVal row As Integer)
 
         ' Both 대출금 and 미수금 must be nonzero; for example 5 and 0 leaves the row uncoloured.
-        If drVAL(fpS.Cells(row, auua.pos("대출금", True, True)).Text, True) <> 0 And drVAL(fpS.Cells(row, auua.pos("미수금", True, True)).Text, True) <> 0 Then
+        If drVAL(fpS.Cells(row, fpu주문.pos("대출금", True, True)).Text, True) <> 0 And drVAL(fpS.Cells(row, fpu주문.pos("미수금", True, True)).Text, True) <> 0 Then
             ' Colours the range from the 로켓배송 column through the last column of that row.
-            fpS.Cells(row, auua.pos("로켓배송", True, True), row, fpS.ColumnCount - 1).BackColor = Color.MistyRose
+            fpS.Cells(row, fpu주문.pos("로켓배송", True, True), row, fpS.ColumnCount - 1).BackColor = Color.MistyRose
         End If
 
     End Sub
@@ -163,7 +163,7 @@ Partial Public Class XORDER
         ' With an empty grid this returns before any cell read or database change.
         If fpS.RowCount = 0 Then Exit Sub
 
-        패킹번호 = fpS.Cells(r, auua.pos("패킹번호", True, True)).Text
+        패킹번호 = fpS.Cells(r, fpu주문.pos("패킹번호", True, True)).Text
 
         If MsgBox("정말로 이 주문번호와 같은 모든 주문건을 강제 완료처리합니까 ?", MsgBoxStyle.YesNo, 패킹번호) = MsgBoxResult.No Then
             Exit Sub
@@ -203,8 +203,8 @@ Partial Public Class XORDER
         iROW = New System.Collections.ArrayList
 
         For i = 0 To fpS.RowCount - 1
-            If fpS.Cells(i, auua.pos("선택", True, True)).Value = True Then
-                주문번호 = drVAL(fpS.Cells(i, auua.pos("주문번호", True, True)).Text, True)
+            If fpS.Cells(i, fpu주문.pos("선택", True, True)).Value = True Then
+                주문번호 = drVAL(fpS.Cells(i, fpu주문.pos("주문번호", True, True)).Text, True)
                 If 주문번호 > 0 Then
                     iROW.Add(주문번호)
                     강제완료수 = 강제완료수 + 1
@@ -246,9 +246,9 @@ Partial Public Class XORDER
         If fpS.RowCount > 0 And e.ColumnHeader = True And e.Column = 0 Then
             ' The new state is the opposite of the first row's box, so a mixed column becomes all
             ' set or all cleared according to row 0.
-            Dim Check As Boolean = Not fpS.Cells(0, auua.pos("선택", True, True)).Value
+            Dim Check As Boolean = Not fpS.Cells(0, fpu주문.pos("선택", True, True)).Value
             For i = 0 To fpS.RowCount - 1
-                fpS.Cells(i, auua.pos("선택", True, True)).Value = Check
+                fpS.Cells(i, fpu주문.pos("선택", True, True)).Value = Check
             Next
 
         End If
@@ -273,7 +273,7 @@ Partial Public Class XORDER
             End If
 
             '데이터 읽어 보기(주문수정)
-            주문번호 = drVAL(fpS.Cells(iROW, auua.pos("주문번호", True, True)).Text, True)
+            주문번호 = drVAL(fpS.Cells(iROW, fpu주문.pos("주문번호", True, True)).Text, True)
 
             oconn = New OleDb.OleDbConnection(ConnStr)
             주문SQL = "select * from " & s주문테이블 & " where 주문번호=" & 주문번호
@@ -318,9 +318,9 @@ Partial Public Class XORDER
         Dim 출고처들 As New ArrayList
 
         For r = 0 To fpS.RowCount - 1
-            If fpS.Cells(r, auua.pos("선택", True, True)).Value = True Then
-                출고처 = fpS.Cells(r, auua.pos("출고처", True, True)).Text
-                Dim 송장 As Integer = drVAL(fpS.Cells(r, auua.pos("대출금", True, True)).Text, True)
+            If fpS.Cells(r, fpu주문.pos("선택", True, True)).Value = True Then
+                출고처 = fpS.Cells(r, fpu주문.pos("출고처", True, True)).Text
+                Dim 송장 As Integer = drVAL(fpS.Cells(r, fpu주문.pos("대출금", True, True)).Text, True)
                 ' Keeps one entry per non-blank 출고처, paired with the 대출금 of the first checked row
                 ' that has it.
                 If 출고처.Trim <> "" And 출고처들.IndexOf(출고처) = -1 Then

@@ -149,7 +149,7 @@ Partial Public Class XORDER
                     ' PriceConv receives convQty, not checkQty, so checkQty stays the quantity the
                     ' amount is built from.
                     convQty = checkQty
-                    If auul Then
+                    If is단가환산 Then
                         PriceConv(conn, 0, sheet.mDate, 3, productId, i구매처, convQty, unitPrice, 0, 0, i사업장, "", True, False, False, Nothing)
                     End If
 
@@ -245,7 +245,7 @@ Partial Public Class XORDER
                     orderUid = NullToStr(.Item("e_orderuid"))
                 End With
                 convQty = checkQty
-                If auul Then
+                If is단가환산 Then
                     PriceConv(conn, 0, sheet.mDate, 3, productId, i구매처, convQty, unitPrice, 0, 0, i사업장, "", True, False, False, Nothing)
                 End If
                 unitPrice = drVAL(TRA(unitPrice, xxPICPR, , -1, -1), True)
@@ -282,7 +282,7 @@ Partial Public Class XORDER
                 End If
 
                 bigo.autokey발주 = onlineNo
-                If auum Then
+                If is검수량기록 Then
                     bigo.검수량 = checkQty
                 Else
                     bigo.검수량 = 0

@@ -13,17 +13,17 @@ Partial Public Class XORDER
         Dim nm As String
         Dim nhp As String
         Dim Sig1 As String
-        Sig1 = fpS.Cells(i, auua.pos(9000042, True, True)).Text
-        nhp = fpS.Cells(i, auua.pos(9000043, True, True)).Text
-        n = fpS.Cells(i, auua.pos(9000044, True, True)).Text
+        Sig1 = fpS.Cells(i, fpu주문.pos(9000042, True, True)).Text
+        nhp = fpS.Cells(i, fpu주문.pos(9000043, True, True)).Text
+        n = fpS.Cells(i, fpu주문.pos(9000044, True, True)).Text
         Dim nTel As String
-        nTel = fpS.Cells(i, auua.pos(9000045, True, True)).Text
-        ' Column positions come from auua.pos, so the fpS layout must match auua. The cells read
+        nTel = fpS.Cells(i, fpu주문.pos(9000045, True, True)).Text
+        ' Column positions come from fpu주문.pos, so the fpS layout must match fpu주문. The cells read
         ' into j and nSerial must hold integers, or CInt throws before any prompt appears.
-        j = CInt(fpS.Cells(i, auua.pos(9000046, True, True)).Text)
+        j = CInt(fpS.Cells(i, fpu주문.pos(9000046, True, True)).Text)
         Dim nSerial As Integer
-        nSerial = CInt(fpS.Cells(i, auua.pos(9000047, True, True)).Text)
-        nm = fpS.Cells(i, auua.pos(9000049, True, True)).Text
+        nSerial = CInt(fpS.Cells(i, fpu주문.pos(9000047, True, True)).Text)
+        nm = fpS.Cells(i, fpu주문.pos(9000049, True, True)).Text
 
         Dim str As String
         str = InputBox(9000048, nhp & " ] [" & n & " ] [" & nTel & 9000050 & nm, nm)
@@ -83,10 +83,10 @@ Partial Public Class XORDER
         ' An empty grid returns before any cell is read; the ActiveRowIndex taken above is used
         ' only after this check.
         If FpGTITS.RowCount = 0 Then Exit Sub
-        nSerial = CInt(FpGTITS.Cells(i, autz.pos(9000065, True, True)).Text)
-        nTempSerial = CInt(FpGTITS.Cells(i, autz.pos(9000066, True, True)).Text)
-        nSn = FpGTITS.Cells(i, autz.pos(9000067, True, True)).Text
-        nSName = FpGTITS.Cells(i, autz.pos(9000068, True, True)).Text
+        nSerial = CInt(FpGTITS.Cells(i, fpu온라인수주.pos(9000065, True, True)).Text)
+        nTempSerial = CInt(FpGTITS.Cells(i, fpu온라인수주.pos(9000066, True, True)).Text)
+        nSn = FpGTITS.Cells(i, fpu온라인수주.pos(9000067, True, True)).Text
+        nSName = FpGTITS.Cells(i, fpu온라인수주.pos(9000068, True, True)).Text
 
         ' auug is shared form state: three slices of nSn joined by commas. Below, it picks the
         ' S-prefixed table and supplies the 상호 value.

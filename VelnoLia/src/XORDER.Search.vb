@@ -8,47 +8,47 @@ Partial Public Class XORDER
     Private is검색실패 As Boolean
 
     ''' <summary>
-    ''' Copies one data row into row nRow of fpS, looking up each column by its header through auua,
+    ''' Copies one data row into row nRow of fpS, looking up each column by its header through fpu주문,
     ''' so the column order on the sheet can change freely.
     ''' </summary>
     Private Sub F행쓰기(ByVal drv As DataRowView, ByVal nRow As Integer)
         With fpS
-            .Cells(nRow, auua.pos("index")).Text = NullToStr(drv("seq"))
-            .Cells(nRow, auua.pos("일자")).Text = NullToStr(drv("appdate"))
-            .Cells(nRow, auua.pos("업체")).Text = NullToStr(drv("appcode"))
-            .Cells(nRow, auua.pos("거래처")).Text = NullToStr(drv("extcode"))
-            .Cells(nRow, auua.pos("품목코드")).Text = NullToStr(drv("ipgocode"))
-            .Cells(nRow, auua.pos("품명")).Text = NullToStr(drv("ipgoname"))
-            .Cells(nRow, auua.pos("약국코드")).Text = NullToStr(drv("drugcode"))
-            .Cells(nRow, auua.pos("약국명")).Text = NullToStr(drv("drugname"))
-            .Cells(nRow, auua.pos("현재고")).Text = TRG(NullToNum(drv("amount")), config.xxPICEA)
-            .Cells(nRow, auua.pos("적정재고")).Text = TRG(NullToNum(drv("MAXAMOUNT")), config.xxPICEA)
-            .Cells(nRow, auua.pos("추가재고")).Text = TRG(NullToNum(drv("reqamount")), config.xxPICEA)
+            .Cells(nRow, fpu주문.pos("index")).Text = NullToStr(drv("seq"))
+            .Cells(nRow, fpu주문.pos("일자")).Text = NullToStr(drv("appdate"))
+            .Cells(nRow, fpu주문.pos("업체")).Text = NullToStr(drv("appcode"))
+            .Cells(nRow, fpu주문.pos("거래처")).Text = NullToStr(drv("extcode"))
+            .Cells(nRow, fpu주문.pos("품목코드")).Text = NullToStr(drv("ipgocode"))
+            .Cells(nRow, fpu주문.pos("품명")).Text = NullToStr(drv("ipgoname"))
+            .Cells(nRow, fpu주문.pos("약국코드")).Text = NullToStr(drv("drugcode"))
+            .Cells(nRow, fpu주문.pos("약국명")).Text = NullToStr(drv("drugname"))
+            .Cells(nRow, fpu주문.pos("현재고")).Text = TRG(NullToNum(drv("amount")), config.xxPICEA)
+            .Cells(nRow, fpu주문.pos("적정재고")).Text = TRG(NullToNum(drv("MAXAMOUNT")), config.xxPICEA)
+            .Cells(nRow, fpu주문.pos("추가재고")).Text = TRG(NullToNum(drv("reqamount")), config.xxPICEA)
             ' Both 추가재고 and 요청수량 are filled from reqamount, formatted once with config.xxPICEA and
             ' once with config.xxPICPR.
-            .Cells(nRow, auua.pos("요청수량")).Text = TRG(NullToNum(drv("reqamount")), config.xxPICPR)
-            .Cells(nRow, auua.pos("주문구분")).Text = NullToStr(drv("CLASSNAME"))
-            .Cells(nRow, auua.pos("재고구분")).Text = NullToStr(drv("state"))
-            .Cells(nRow, auua.pos(config.SaName("품목"))).Text = NullToStr(drv("sagubn_name"))
-            .Cells(nRow, auua.pos("보유량")).Text = TRG(NullToNum(drv("STOCKamount")), config.xxPICPR)
-            .Cells(nRow, auua.pos("실재고")).Text = TRG(NullToNum(drv("realampay")), config.xxPICPR)
-            .Cells(nRow, auua.pos("주문수정량")).Text = NullToNum(drv("rampay"))
-            .Cells(nRow, auua.pos("청구단가")).Text = drv("chung")
-            .Cells(nRow, auua.pos("청구금액")).Text = ""
-            .Cells(nRow, auua.pos("총금액")).Text = drv("InAmt")
-            .Cells(nRow, auua.pos("입고처리")).Text = NullToNum(drv("inuse"))
-            .Cells(nRow, auua.pos("담당사원")).Text = NullToStr(drv("empname"))
-            .Cells(nRow, auua.pos("입고처리일자")).Text = NullToStr(drv("intime"))
-            .Cells(nRow, auua.pos("전표일련번호")).Text = NullToNum(drv("Jinum"))
-            .Cells(nRow, auua.pos("suju_code")).Text = NullToNum(drv("suju_code"))
-            .Cells(nRow, auua.pos("suju_seq")).Text = NullToNum(drv("suju_seq"))
+            .Cells(nRow, fpu주문.pos("요청수량")).Text = TRG(NullToNum(drv("reqamount")), config.xxPICPR)
+            .Cells(nRow, fpu주문.pos("주문구분")).Text = NullToStr(drv("CLASSNAME"))
+            .Cells(nRow, fpu주문.pos("재고구분")).Text = NullToStr(drv("state"))
+            .Cells(nRow, fpu주문.pos(config.SaName("품목"))).Text = NullToStr(drv("sagubn_name"))
+            .Cells(nRow, fpu주문.pos("보유량")).Text = TRG(NullToNum(drv("STOCKamount")), config.xxPICPR)
+            .Cells(nRow, fpu주문.pos("실재고")).Text = TRG(NullToNum(drv("realampay")), config.xxPICPR)
+            .Cells(nRow, fpu주문.pos("주문수정량")).Text = NullToNum(drv("rampay"))
+            .Cells(nRow, fpu주문.pos("청구단가")).Text = drv("chung")
+            .Cells(nRow, fpu주문.pos("청구금액")).Text = ""
+            .Cells(nRow, fpu주문.pos("총금액")).Text = drv("InAmt")
+            .Cells(nRow, fpu주문.pos("입고처리")).Text = NullToNum(drv("inuse"))
+            .Cells(nRow, fpu주문.pos("담당사원")).Text = NullToStr(drv("empname"))
+            .Cells(nRow, fpu주문.pos("입고처리일자")).Text = NullToStr(drv("intime"))
+            .Cells(nRow, fpu주문.pos("전표일련번호")).Text = NullToNum(drv("Jinum"))
+            .Cells(nRow, fpu주문.pos("suju_code")).Text = NullToNum(drv("suju_code"))
+            .Cells(nRow, fpu주문.pos("suju_seq")).Text = NullToNum(drv("suju_seq"))
             ' In per-order mode, the order number, supplier and employee come from the active row
             ' of the per-order list. They overwrite the 거래처 value written from the data row above.
             If FpGTITS.RowCount > 0 Then
                 Dim n행 As Integer = FpGTITS.ActiveRowIndex
-                .Cells(nRow, auua.pos("발주번호")).Text = FpGTITS.Cells(n행, autz.pos("발주번호")).Text
-                .Cells(nRow, auua.pos("거래처")).Text = FpGTITS.Cells(n행, autz.pos("거래처")).Text
-                .Cells(nRow, auua.pos("사원")).Text = FpGTITS.Cells(n행, autz.pos("사원")).Text
+                .Cells(nRow, fpu주문.pos("발주번호")).Text = FpGTITS.Cells(n행, fpu온라인수주.pos("발주번호")).Text
+                .Cells(nRow, fpu주문.pos("거래처")).Text = FpGTITS.Cells(n행, fpu온라인수주.pos("거래처")).Text
+                .Cells(nRow, fpu주문.pos("사원")).Text = FpGTITS.Cells(n행, fpu온라인수주.pos("사원")).Text
             End If
         End With
         ' Runs only after every cell of the row has been filled.
@@ -81,7 +81,7 @@ Partial Public Class XORDER
                         Sort_Col = "입고일"
                 End Select
                 For i As Integer = 0 To FpGTITS.RowCount - 1
-                    If drAT(tb검색.Text.Trim, FpGTITS.Cells(i, autz.pos(Sort_Col)).Text, False) = 0 Then
+                    If drAT(tb검색.Text.Trim, FpGTITS.Cells(i, fpu온라인수주.pos(Sort_Col)).Text, False) = 0 Then
                         FpGTITS.Rows(i).Visible = False
                     Else
                         FpGTITS.Rows(i).Visible = True
@@ -106,19 +106,19 @@ Partial Public Class XORDER
         ' pharmacy name column.
         Select Case cb정렬.SelectedIndex
             Case 0
-                Find열 = auua.pos("발주번호")
+                Find열 = fpu주문.pos("발주번호")
             Case 1
-                Find열 = auua.pos("발주일자")
+                Find열 = fpu주문.pos("발주일자")
             Case 2
-                Find열 = auua.pos("거래처명")
+                Find열 = fpu주문.pos("거래처명")
             Case 3
-                Find열 = auua.pos("제약회사명")
+                Find열 = fpu주문.pos("제약회사명")
             Case 4
-                Find열 = auua.pos("품목코드")
+                Find열 = fpu주문.pos("품목코드")
             Case 5
-                Find열 = auua.pos("품목명")
+                Find열 = fpu주문.pos("품목명")
             Case Else
-                Find열 = auua.pos("약국명")
+                Find열 = fpu주문.pos("약국명")
         End Select
 
         ' When the chosen label contains 약국명, each cell and the search text are both passed
@@ -188,33 +188,33 @@ Partial Public Class XORDER
         ReDim strsort(2)
         Select Case cb정렬.SelectedIndex
             Case 0
-                strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("발주번호"), True, System.Collections.Comparer.Default)
-                strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
-                strsort(2) = New FarPoint.Win.Spread.SortInfo(auua.pos("품목명"), True, System.Collections.Comparer.Default)
+                strsort(0) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("발주번호"), True, System.Collections.Comparer.Default)
+                strsort(1) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("일련번호"), True, System.Collections.Comparer.Default)
+                strsort(2) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("품목명"), True, System.Collections.Comparer.Default)
             Case 1
-                strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("발주일자"), True, System.Collections.Comparer.Default)
-                strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
-                strsort(2) = New FarPoint.Win.Spread.SortInfo(auua.pos("품목명"), True, System.Collections.Comparer.Default)
+                strsort(0) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("발주일자"), True, System.Collections.Comparer.Default)
+                strsort(1) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("일련번호"), True, System.Collections.Comparer.Default)
+                strsort(2) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("품목명"), True, System.Collections.Comparer.Default)
             Case 2
-                strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("거래처명"), True, System.Collections.Comparer.Default)
-                strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("발주번호"), True, System.Collections.Comparer.Default)
-                strsort(2) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
+                strsort(0) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("거래처명"), True, System.Collections.Comparer.Default)
+                strsort(1) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("발주번호"), True, System.Collections.Comparer.Default)
+                strsort(2) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("일련번호"), True, System.Collections.Comparer.Default)
             Case 3
-                strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("제약회사명"), True, System.Collections.Comparer.Default)
-                strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("발주번호"), True, System.Collections.Comparer.Default)
-                strsort(2) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
+                strsort(0) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("제약회사명"), True, System.Collections.Comparer.Default)
+                strsort(1) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("발주번호"), True, System.Collections.Comparer.Default)
+                strsort(2) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("일련번호"), True, System.Collections.Comparer.Default)
             Case 4
-                strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("품목코드"), True, System.Collections.Comparer.Default)
-                strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("발주번호"), True, System.Collections.Comparer.Default)
-                strsort(2) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
+                strsort(0) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("품목코드"), True, System.Collections.Comparer.Default)
+                strsort(1) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("발주번호"), True, System.Collections.Comparer.Default)
+                strsort(2) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("일련번호"), True, System.Collections.Comparer.Default)
             Case 5
-                strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("EDI"), True, System.Collections.Comparer.Default)
-                strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("발주번호"), True, System.Collections.Comparer.Default)
-                strsort(2) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
+                strsort(0) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("EDI"), True, System.Collections.Comparer.Default)
+                strsort(1) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("발주번호"), True, System.Collections.Comparer.Default)
+                strsort(2) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("일련번호"), True, System.Collections.Comparer.Default)
             Case 6
                 ReDim strsort(1)
-                strsort(0) = New FarPoint.Win.Spread.SortInfo(auua.pos("약국명"), True, System.Collections.Comparer.Default)
-                strsort(1) = New FarPoint.Win.Spread.SortInfo(auua.pos("일련번호"), True, System.Collections.Comparer.Default)
+                strsort(0) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("약국명"), True, System.Collections.Comparer.Default)
+                strsort(1) = New FarPoint.Win.Spread.SortInfo(fpu주문.pos("일련번호"), True, System.Collections.Comparer.Default)
             Case 7 '발주일
                 ' The cursor is restored first because the search handler sets the wait cursor
                 ' itself.
@@ -255,7 +255,7 @@ Partial Public Class XORDER
         Item.WorkName = autm
         Item.WorkName2 = autn
         ' The dialog receives this form's column map and sheet, so it works on the same grid.
-        Item.f = auua
+        Item.f = fpu주문
         Item.fpS = Me.fpS
         ' In per-order mode, the order number, supplier and employee are locked and pre-filled
         ' from the active per-order row. The employee column is found through config.SaName.
@@ -265,9 +265,9 @@ Partial Public Class XORDER
             Item.tb사원.ReadOnly = True
             If FpGTITS.RowCount > 0 Then
                 Dim n행 As Integer = FpGTITS.ActiveRowIndex
-                Item.tb발주번호.Text = FpGTITS.Cells(n행, autz.pos("발주번호")).Text
-                Item.tb거래처.Text = FpGTITS.Cells(n행, autz.pos("거래처")).Text
-                Item.tb사원.Text = FpGTITS.Cells(n행, autz.pos(config.SaName("사원"))).Text
+                Item.tb발주번호.Text = FpGTITS.Cells(n행, fpu온라인수주.pos("발주번호")).Text
+                Item.tb거래처.Text = FpGTITS.Cells(n행, fpu온라인수주.pos("거래처")).Text
+                Item.tb사원.Text = FpGTITS.Cells(n행, fpu온라인수주.pos(config.SaName("사원"))).Text
             End If
         End If
         If Item.ShowDialog() = DialogResult.OK Then
@@ -291,7 +291,7 @@ Partial Public Class XORDER
         Item.FILE = s주문테이블
         Item.WorkName = autm
         Item.WorkName2 = autn
-        Item.f = auua
+        Item.f = fpu주문
         Item.fpS = Me.fpS
         If ck건별조회.Checked Then
             Item.tb발주번호.ReadOnly = True

@@ -77,7 +77,7 @@ Partial Public Class XORDER
 
             ' The combo index is a single character, so only indexes 0–9 can be stored.
             cb온라인수주.SelectedIndex = CInt(util.drVAL(util.SUBS(a, 6, 1), True))
-            auul = util.BooIF(util.SUBS(a, 7, 1) = eaFkVdCf4(3835716), True, False)
+            is단가환산 = util.BooIF(util.SUBS(a, 7, 1) = eaFkVdCf4(3835716), True, False)
             ctm검색기간기억.Checked = util.BooIF(util.SUBS(a, 8, 1) = eaFkVdCf4(3835722), True, False)
             ' Dates and sort order are applied only when the remember-range flag in char 8 is set.
             ' Chars 9–16 and 17–24 are each 8-character dates for util.CTOD, and chars 25–26 hold
@@ -87,7 +87,7 @@ Partial Public Class XORDER
                 dt2.Value = util.CTOD(util.SUBS(a, 17, 8))
                 cb정렬.SelectedIndex = CInt(util.drVAL(util.SUBS(a, 25, 2), True))
             End If
-            auum = util.BooIF(util.SUBS(a, 27, 1) = eaFkVdCf4(3835728), True, False)
+            is검수량기록 = util.BooIF(util.SUBS(a, 27, 1) = eaFkVdCf4(3835728), True, False)
         End If
     End Sub
     ''' <summary>
@@ -173,31 +173,31 @@ Partial Public Class XORDER
                             Next
                             With FpGTITS
                                 .RowCount += 1 : r1 = .RowCount - 1
-                                ' Every cell is located by column name through autz.pos, so the
+                                ' Every cell is located by column name through fpu온라인수주.pos, so the
                                 ' column order in the grid does not matter here.
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837260), True, True)).Text = KEY
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837260), True, True)).Text = KEY
                                 Call F주문상태표시(r1, util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837272))))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837284), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837294)))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837310), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837322)))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837340), True, True)).Text = 지시코드
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837348), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837360))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837374), True, True)).Text = util.YEAR4(KEY2)
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837386), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837398)))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837422), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837434)))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837450), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837458))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837284), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837294)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837310), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837322)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837340), True, True)).Text = 지시코드
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837348), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837360))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837374), True, True)).Text = util.YEAR4(KEY2)
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837386), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837398)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837422), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837434)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837450), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837458))
                                 ' The totals are formatted by util.TRG using config.xxPICEA.
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837468), True, True)).Text = util.TRG(SUM1, config.xxPICEA, eaFkVdCf4(3837480))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837486), True, True)).Text = util.TRG(SUM2, config.xxPICEA, eaFkVdCf4(3837498))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837504), True, True)).Text = util.TRG(SUM3, config.xxPICEA, eaFkVdCf4(3837516))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837522), True, True)).Text = MainUt.KSTR2(CInt(auuc.DefaultView(r).Item(eaFkVdCf4(3837530))), 0)
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837542), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837552)))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837562), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837572)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837468), True, True)).Text = util.TRG(SUM1, config.xxPICEA, eaFkVdCf4(3837480))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837486), True, True)).Text = util.TRG(SUM2, config.xxPICEA, eaFkVdCf4(3837498))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837504), True, True)).Text = util.TRG(SUM3, config.xxPICEA, eaFkVdCf4(3837516))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837522), True, True)).Text = MainUt.KSTR2(CInt(auuc.DefaultView(r).Item(eaFkVdCf4(3837530))), 0)
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837542), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837552)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837562), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837572)))
                                 ' The header name for this column is built through config.SaName,
                                 ' not written as a fixed name.
-                                .Cells(r1, autz.pos(config.SaName(eaFkVdCf4(3837582)), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837590)))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837606), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837624))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837646), True, True)).Text = util.NullToNum(auuc.DefaultView(r).Item(eaFkVdCf4(3837658)))
-                                .Cells(r1, autz.pos(eaFkVdCf4(3837674), True, True)).Text = util.NullToNum(auuc.DefaultView(r).Item(eaFkVdCf4(3837682)))
+                                .Cells(r1, fpu온라인수주.pos(config.SaName(eaFkVdCf4(3837582)), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837590)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837606), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837624))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837646), True, True)).Text = util.NullToNum(auuc.DefaultView(r).Item(eaFkVdCf4(3837658)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837674), True, True)).Text = util.NullToNum(auuc.DefaultView(r).Item(eaFkVdCf4(3837682)))
                             End With
                         End If
                     End With
@@ -215,22 +215,22 @@ Partial Public Class XORDER
         If e6EgGHlmH(20824) Then
             Select Case b
                 Case eaFkVdCf4(3837694)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837700), True, True)).Text = eaFkVdCf4(3837712)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837728), True, True)).BackColor = Drawing.Color.LightGreen
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837700), True, True)).Text = eaFkVdCf4(3837712)
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837728), True, True)).BackColor = Drawing.Color.LightGreen
                 Case eaFkVdCf4(3837740)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837746), True, True)).Text = eaFkVdCf4(3837758)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837774), True, True)).BackColor = Drawing.Color.Green
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837746), True, True)).Text = eaFkVdCf4(3837758)
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837774), True, True)).BackColor = Drawing.Color.Green
                 Case eaFkVdCf4(3837786)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837792), True, True)).Text = eaFkVdCf4(3837804)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837820), True, True)).BackColor = Drawing.Color.PaleTurquoise
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837792), True, True)).Text = eaFkVdCf4(3837804)
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837820), True, True)).BackColor = Drawing.Color.PaleTurquoise
                 Case eaFkVdCf4(3837832)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837838), True, True)).Text = eaFkVdCf4(3837850)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837866), True, True)).BackColor = Drawing.Color.PaleTurquoise
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837838), True, True)).Text = eaFkVdCf4(3837850)
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837866), True, True)).BackColor = Drawing.Color.PaleTurquoise
                 Case eaFkVdCf4(3837878)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837884), True, True)).Text = eaFkVdCf4(3837896)
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837912), True, True)).BackColor = Drawing.Color.Blue
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837884), True, True)).Text = eaFkVdCf4(3837896)
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837912), True, True)).BackColor = Drawing.Color.Blue
                 Case Else
-                    FpGTITS.Cells(a, autz.pos(eaFkVdCf4(3837924), True, True)).Text = b
+                    FpGTITS.Cells(a, fpu온라인수주.pos(eaFkVdCf4(3837924), True, True)).Text = b
             End Select
         End If
     End Sub
@@ -255,7 +255,7 @@ Partial Public Class XORDER
             ' Single-order narrowing needs both the checkbox and at least one FpGTITS row. Single
             ' quotes in the key are doubled, so O'Neil is sent as O''Neil inside the literal.
             If FpGTITS.RowCount > 0 And ck건별조회.Checked Then
-                If a.Length = 0 Then a = FpGTITS.Cells(0, autz.pos(eaFkVdCf4(3838002), True, True)).Text
+                If a.Length = 0 Then a = FpGTITS.Cells(0, fpu온라인수주.pos(eaFkVdCf4(3838002), True, True)).Text
                 검색사건 += eaFkVdCf4(3838014) & a.Replace("'", "''") & eaFkVdCf4(3838052)
             End If
             Dim DGTT As Integer = util.IntIF(WORK = 1, 13, 21)
@@ -299,7 +299,7 @@ Partial Public Class XORDER
                     ' matches, no row is selected and both fields keep their values.
                     If autx = -1 And auty > 0 Then
                         For i = 0 To fpS.RowCount - 1
-                            If auty = fpS.Cells(i, auua.pos(eaFkVdCf4(3839418), True, True)).Value Then
+                            If auty = fpS.Cells(i, fpu주문.pos(eaFkVdCf4(3839418), True, True)).Value Then
                                 fpS.SetActiveCell(i, 0) : fpS.AddSelection(i, 0, 1, 1)
                                 fp.ShowRow(0, i, FarPoint.Win.Spread.VerticalPosition.Center)
                                 autx = i : auty = 0
