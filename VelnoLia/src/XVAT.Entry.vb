@@ -73,9 +73,9 @@ Partial Public Class XVAT
 
         Dim 사입처 As String
         Me.Cursor = Cursors.WaitCursor
-        ' avhe is reset before the lookup, so a failed or cancelled pick leaves it at 0, and
+        ' i거래처코드 is reset before the lookup, so a failed or cancelled pick leaves it at 0, and
         ' bt거래검색 then refuses to search.
-        avhe = 0
+        i거래처코드 = 0
 
         With FpS매출
 
@@ -87,13 +87,13 @@ Partial Public Class XVAT
             ' Only a code above zero counts as a chosen customer; anything else takes the Else
             ' branch, which blanks the name fields.
             If CDbl(거래처(0)) > 0 Then
-                avhe = CInt(거래처(0))
+                i거래처코드 = CInt(거래처(0))
                 s거래처명 = 거래처(1)
                 tb거래처.Text = 거래처(1)
                 Dim da As OleDbDataAdapter
                 Dim cn As New OleDbConnection(config.ConnStr)
-                ' The customer row is fetched by custno using the code just stored in avhe.
-                da = New OleDbDataAdapter("select * from xzcust where custno=" & avhe, cn)
+                ' The customer row is fetched by custno using the code just stored in i거래처코드.
+                da = New OleDbDataAdapter("select * from xzcust where custno=" & i거래처코드, cn)
                 Dim dt As New DataTable
                 da.Fill(dt)
 
@@ -111,10 +111,10 @@ Partial Public Class XVAT
                 ' picked name s거래처명; otherwise the substitute name goes into both.
                 If 사입처.Trim.Length = 0 Then
                     .Cells(3, 20).Text = util.NullToStr(dr("companyname"))
-                    lb거래처코드.Text = s거래처명 & " " & avhe & "; "
+                    lb거래처코드.Text = s거래처명 & " " & i거래처코드 & "; "
                 Else
                     .Cells(3, 20).Text = 사입처
-                    lb거래처코드.Text = 사입처 & " " & avhe & "; "
+                    lb거래처코드.Text = 사입처 & " " & i거래처코드 & "; "
                 End If
 
                 .Cells(3, 27).Text = util.prtSUBS(util.NullToStr(dr("notesa")), 1, 30)
@@ -269,9 +269,9 @@ Partial Public Class XVAT
         Dim i, SANO As Integer
         Dim sGROUP As String
 
-        ' A customer must have been picked first, because avhe is the filter for every query
+        ' A customer must have been picked first, because i거래처코드 is the filter for every query
         ' below.
-        If avhe = 0 Then
+        If i거래처코드 = 0 Then
             util.SIGN("거래처를 지정해야 합니다.", 2, , True, False, True)
             Exit Sub
         End If
@@ -309,7 +309,7 @@ Partial Public Class XVAT
                 ' below 3 (3 or below under 영세), and the customer appears as either sanja or chkdrgno.
                 sSQL = "select * from xvatdt" & util.cYY(i) & _
                          " a WHERE a.occurdat>='" & s조회시작일 & "' and a.occurdat<='" & s조회종료일 & "'" & _
-                         " and a.taxtype" & IIf(rd영세.Checked, "<=3", "<3") & " and (a.sanja=" & avhe & " or a.chkdrgno=" & avhe & ")" & _
+                         " and a.taxtype" & IIf(rd영세.Checked, "<=3", "<3") & " and (a.sanja=" & i거래처코드 & " or a.chkdrgno=" & i거래처코드 & ")" & _
                          " group by " & sGROUP
 
                 ad = New OleDbDataAdapter(sSQL, con)
@@ -372,7 +372,7 @@ Partial Public Class XVAT
                 ' For example, a row with mid 1, dvat 1000 and vat 100 adds 1100, while mid 5 with
                 ' the same amounts adds 1000.
                 If WORK = 1 AndAlso ck수금액기준.Checked Then
-                    If avhe = avhq Then
+                    If i거래처코드 = avhq Then
                         Select Case avhp
                             Case 1, 5, 8, 11, 30, 31
                                 If avhp = 1 Or avhp = 11 Then
@@ -384,7 +384,7 @@ Partial Public Class XVAT
                     End If
                     ' Rows where the customer is chkdrgno count only for mid 12, which adds dvat
                     ' plus vat, and mid 28, which adds dvat.
-                    If avhe = avhr Then
+                    If i거래처코드 = avhr Then
                         Select Case avhp
                             Case 12
                                 공급가액총계 = 공급가액총계 + (avhw + d세액)
@@ -395,8 +395,8 @@ Partial Public Class XVAT
                 Else
                     ' Otherwise a row counts when the customer is sanja with mid up to 4 or equal
                     ' to 16, or is chkdrgno with mid 19, 20, 22 or 23.
-                    If (avhe = avhq And (avhp <= 4 Or avhp = 16)) Or _
-                    (avhe = avhr And (avhp = 19 Or avhp = 22 Or _
+                    If (i거래처코드 = avhq And (avhp <= 4 Or avhp = 16)) Or _
+                    (i거래처코드 = avhr And (avhp = 19 Or avhp = 22 Or _
                     avhp = 23 Or avhp = 20)) Then
                         ' 과세 sums supply and tax of rows with nonzero vat. The other types sum
                         ' supply only, from zero-vat rows with taxtype 1 (면세), taxtype 3 (영세), or
@@ -469,7 +469,7 @@ Partial Public Class XVAT
                 Else
                     target = 1
                 End If
-                VAT.XVAT_F거래검색(avhe, dt거래검색1.Value, dt거래검색2.Value, 공급가액총계, 세액총계, target)
+                VAT.XVAT_F거래검색(i거래처코드, dt거래검색1.Value, dt거래검색2.Value, 공급가액총계, 세액총계, target)
                 ' In this branch, the totals as they stand after the call are written straight
                 ' into row 13 and the summary cells, so rows 14–16 are not added in.
                 .Cells(13, i공급가열).Text = util.TRG(공급가액총계, config.xxPICGUM, "0")

@@ -15,7 +15,7 @@ Partial Public Class XVAT
     Private s옵션설정 As String
     Private s선택탭 As String
     Private is로드완료 As Boolean
-    Private avjm As System.Drawing.Color
+    Private c불러오기기본색 As System.Drawing.Color
     Private avjo As String = ""
     Private s초기검색어 As String
 
@@ -209,7 +209,7 @@ Partial Public Class XVAT
             dt거래검색1.Value = config.x서버시계 : dt거래검색2.Value = config.x서버시계
             ' Taken after the colour branch, so it records the load button's colour once F버튼색상처리
             ' may have changed it.
-            avjm = bt불러오기.BackColor
+            c불러오기기본색 = bt불러오기.BackColor
 
             ' Restores the saved layout and options instead of resetting them to defaults.
             F화면배치적용(False)

@@ -402,8 +402,8 @@ Partial Public Class XVAT
 
         ' The cell text is converted to an Integer implicitly, so the 업체키 column is expected to
         ' hold a number. Zero or a negative key skips the company lookup.
-        avhe = fpS.Cells(r, f.pos("업체키", True, True)).Text
-        If avhe > 0 Then
+        i거래처코드 = fpS.Cells(r, f.pos("업체키", True, True)).Text
+        If i거래처코드 > 0 Then
             Dim qt1 As String
             Dim qt2() As String
             Dim li1 As Integer
@@ -411,7 +411,7 @@ Partial Public Class XVAT
             Dim cnn As New System.Data.OleDb.OleDbConnection(config.ConnStr)
             ' The integer key is placed straight into the SQL text, and the adapter is kept in
             ' avjs.
-            avjs = New System.Data.OleDb.OleDbDataAdapter("Select * from 업체 where 업체코드=" & avhe, cnn)
+            avjs = New System.Data.OleDb.OleDbDataAdapter("Select * from 업체 where 업체코드=" & i거래처코드, cnn)
             Dim ds As New System.Data.DataTable
             avjs.Fill(ds)
             If ds.Rows.Count > 0 Then
@@ -424,9 +424,9 @@ Partial Public Class XVAT
                     qt1 = qt2(0)
                     li1 = util.drVAL(qt2(1), True)
                     If qt1.Trim.Length = 0 Then
-                        Me.lb거래처코드.Text = util.NullToStr(.Item("거래처코드")) & "(" & CStr(avhe) & ")"
+                        Me.lb거래처코드.Text = util.NullToStr(.Item("거래처코드")) & "(" & CStr(i거래처코드) & ")"
                     Else
-                        Me.lb거래처코드.Text = qt1 & "(" & CStr(avhe) & ")"
+                        Me.lb거래처코드.Text = qt1 & "(" & CStr(i거래처코드) & ")"
                     End If
                     ' The 부서담당 combo is filled from the same one-row company table.
                     VatUtil.make부서담당combo(ds, Me.cb부서담당호출)

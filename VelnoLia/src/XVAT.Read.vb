@@ -276,7 +276,7 @@ Inherits System.Windows.Forms.Form
             lb합계금액.ForeColor = System.Drawing.Color.Blue
         End If
         A엑박번역()
-        bt불러오기.BackColor = avjm : bt불러오기.ForeColor = SystemColors.ControlText
+        bt불러오기.BackColor = c불러오기기본색 : bt불러오기.ForeColor = SystemColors.ControlText
         If avjw = True Then
             avjw = False
             ' Sorts 수정사유 descending, then 계산서키 ascending.

@@ -201,7 +201,7 @@ Partial Public Class XVAT
 
         ' The key written to INVCMD_MGTKEY is derived from dt작성 through util.DTOC4.
         CMD.Parameters("@INVCMD_MGTKEY").Value = util.DTOC4(dt작성.Value, False)
-        CMD.Parameters("@INVCMD_TAXGBN").Value = avhe
+        CMD.Parameters("@INVCMD_TAXGBN").Value = i거래처코드
         CMD.Parameters("@INVCMD_TRADEGBN").Value = WORK
 
         CMD.Parameters("@INVCMD_SUPPLYAMT").Value = d공급가합계        '세금계산서 금액

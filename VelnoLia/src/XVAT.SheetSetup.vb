@@ -6,7 +6,7 @@ Partial Public Class XVAT
     ''' <summary>
     ''' F시트지우기 resets this to 0 along with s거래처명 whenever the sheet's input cells are cleared.
     ''' </summary>
-    Private avhe As Integer
+    Private i거래처코드 As Integer
     Private s거래처명 As String
     ''' <summary>
     ''' Prefix text that rd매출_CheckedChanged sets on each sales/purchases switch. F시트꾸미기 puts it in the sheet title
@@ -234,7 +234,7 @@ Partial Public Class XVAT
 
     ''' <summary>
     ''' Blanks every cell listed in 시트셀목록, so it clears nothing unless F시트셀목록작성 has filled the list. It
-    ''' then resets avhe, s거래처명 and the customer code label and text box.
+    ''' then resets i거래처코드, s거래처명 and the customer code label and text box.
     ''' </summary>
     Private Sub F시트지우기(ByVal sheet As SheetView)
         If Not ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.e6EgGHlmH(21088) Then
@@ -250,7 +250,7 @@ Partial Public Class XVAT
             Dim colIdx As Integer = CInt(시트셀목록(idx)(1))
             sheet.Cells(rowIdx, colIdx).Text = ""
         Next
-        Me.avhe = 0
+        Me.i거래처코드 = 0
         Me.s거래처명 = ""
         lb거래처코드.Text = ""
         tb거래처.Text = ""
