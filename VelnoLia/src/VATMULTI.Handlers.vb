@@ -45,7 +45,7 @@ Partial Public Class VATMULTI
     ''' <summary>
     ''' Recomputed on every change of cb출력조건; True only for its second entry (index 1).
     ''' </summary>
-    Private apiy As Boolean
+    Private isVAT추가 As Boolean
     ''' <summary>
     ''' Its pos method turns a column name into a column index for every grid lookup here.
     ''' </summary>
@@ -326,20 +326,20 @@ Partial Public Class VATMULTI
         If Not apix Then Exit Sub
 
         'VAT추가
-        apiy = False
+        isVAT추가 = False
 
-        ' Works with index plus one, so the second entry is case 2; every other entry leaves apiy
+        ' Works with index plus one, so the second entry is case 2; every other entry leaves isVAT추가
         ' False.
         Select Case cb출력조건.SelectedIndex + 1
             Case 1
             Case 2
-                apiy = True
+                isVAT추가 = True
             Case 3
             Case 4
             Case 5
         End Select
         ' Every change of this list searches again, so the other option handlers call this method
-        ' to get apiy recomputed before their own search.
+        ' to get isVAT추가 recomputed before their own search.
         bt검색_Click(sender, e)
 
 
@@ -485,7 +485,7 @@ Partial Public Class VATMULTI
 
         dt1.Value = dt거래검색1
         dt2.Value = dt거래검색2
-        ' Setting the index raises cb출력조건_SelectedIndexChanged, which recomputes apiy and can
+        ' Setting the index raises cb출력조건_SelectedIndexChanged, which recomputes isVAT추가 and can
         ' already search once when the form is ready.
         cb출력조건.SelectedIndex = cb출력조건index
 

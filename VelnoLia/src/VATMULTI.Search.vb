@@ -285,11 +285,11 @@ Partial Public Class VATMULTI
                 apih = CType(apjc(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478024)), Decimal) '액면금액
                 apii = CType(apjc(i)(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3478034)), Decimal) '세액
 
-                ' When apiy is set, the total-split box is off and the record carries no tax, the
+                ' When isVAT추가 is set, the total-split box is off and the record carries no tax, the
                 ' face amount is taken as tax-inclusive. Supply is the amount divided by 1.1 and
                 ' rounded by util.ROUND, and tax is the remainder, so the two always add back to
                 ' the amount. Example: 22,000 gives 20,000 and 2,000.
-                If Not ck총액나누기.Checked And apiy And apii = 0 Then
+                If Not ck총액나누기.Checked And isVAT추가 And apii = 0 Then
                     If apih > 0 Then
                         q1 = util.ROUND(apih / 1.1, 0)
                         q2 = apih - q1
@@ -313,7 +313,7 @@ Partial Public Class VATMULTI
         Next
 
         '총액을 나누어 계산서 발행시 20110812
-        If ck총액나누기.Checked And apiy Then
+        If ck총액나누기.Checked And isVAT추가 Then
             ' With the total-split box on, each row's two amount cells are added and split once,
             ' so rounding happens per invoice row, not per record. Example, if util.ROUND rounds
             ' to nearest: two tax-free records of 1,005 sum to 2,010, which splits into 1,827 and
