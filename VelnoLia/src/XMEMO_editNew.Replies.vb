@@ -30,15 +30,15 @@ Partial Public Class XMEMO_editNew
     ''' </summary>
     Dim i최종덧글키 As Integer
 
-    Dim audq As DataTable '최초열기로딩 .
+    Dim dt메모 As DataTable '최초열기로딩 .
 
     Dim audr As String
     ''' <summary>
-    ''' audu holds the reply text from the last refresh and audv holds the full listing text. F덧글갱신
+    ''' s이전덧글 holds the reply text from the last refresh and s이전전체 holds the full listing text. F덧글갱신
     ''' compares the new strings against both to decide whether anything changed.
     ''' </summary>
-    Dim audu As String
-    Dim audv As String
+    Dim s이전덧글 As String
+    Dim s이전전체 As String
 
     Dim s최신덧글제목 As String '답글이 있는경우 최신답글txt
 
@@ -75,7 +75,7 @@ Partial Public Class XMEMO_editNew
     Dim auen As Thread  'thread
 
     ''' <summary>
-    ''' Loads the memo row for autokey into audq and fills the caption, menu texts, option
+    ''' Loads the memo row for autokey into dt메모 and fills the caption, menu texts, option
     ''' checkboxes, body and photo. Only the first row is used. With applyOption False, as in F덧글갱신's
     ''' body reload, the option string is not passed to aufg, so options already on screen stay as
     ''' they are.
@@ -89,16 +89,16 @@ Partial Public Class XMEMO_editNew
         Dim sRtf As String
         Dim sql As String = "" & autokey
         adapter = New OleDbDataAdapter(sql, conn)
-        audq = New DataTable
+        dt메모 = New DataTable
         Try
-            adapter.Fill(audq)
+            adapter.Fill(dt메모)
         Catch ex As Exception
             ' On a query error the form is left untouched and the error is only reported.
             util.F에러리포트("" & ex.Message, "", False)
             Return
         End Try
-        If audq.Rows.Count > 0 Then
-            Dim row As DataRow = audq.Rows(0)
+        If dt메모.Rows.Count > 0 Then
+            Dim row As DataRow = dt메모.Rows(0)
             sWriter = CStr(row(""))
             sText = CStr(row(""))
             sRtf = util.NullToStr(row(""))
@@ -207,7 +207,7 @@ Partial Public Class XMEMO_editNew
     ''' <summary>
     ''' Refreshes the reply listing. It queries rows for autokey, records the read on the same open
     ''' connection, and walks the rows to build reader, reply and full-listing strings. These are
-    ''' compared with the snapshots in audu and audv to decide on reloads, alert flags, the button
+    ''' compared with the snapshots in s이전덧글 and s이전전체 to decide on reloads, alert flags, the button
     ''' caption and the form caption.
     ''' </summary>
     Private Sub F덧글갱신(ByVal bRefresh As Boolean)
@@ -329,36 +329,36 @@ Partial Public Class XMEMO_editNew
         If bReloadAttach Then
             F덧글색상읽기()
         End If
-        ' Only the tail past the old reply text is searched. For example, if audu is 30 characters
+        ' Only the tail past the old reply text is searched. For example, if s이전덧글 is 30 characters
         ' and sReplies is 45, the last 15 are checked.
-        If sReplies <> audu AndAlso s긴급메모 <> "" Then
-            sNew = util.drRIGHT(sReplies, sReplies.Length - audu.Length)
+        If sReplies <> s이전덧글 AndAlso s긴급메모 <> "" Then
+            sNew = util.drRIGHT(sReplies, sReplies.Length - s이전덧글.Length)
             If util.drAT("", sNew, False) > 0 Then
                 aucw = True
             End If
         End If
         ' bNoAlert is read after auix. auda is set only when the last reply comes from someone
         ' else and the reply text itself changed.
-        If Not (sReplies = audu) Or Not (sAll = audv) Then
+        If Not (sReplies = s이전덧글) Or Not (sAll = s이전전체) Then
             auix(bNoAlert, bFlag)
             If auei AndAlso Not bNoAlert Then
-                If s최근덧글보낸사람 <> config.xID AndAlso sReplies <> audu Then
+                If s최근덧글보낸사람 <> config.xID AndAlso sReplies <> s이전덧글 Then
                     auda = True
                 End If
                 audb = True
                 bAlerted = True
             End If
         End If
-        ' A reply change updates both snapshots, while a listing-only change updates audv alone. A
+        ' A reply change updates both snapshots, while a listing-only change updates s이전전체 alone. A
         ' listing with one row or none counts as changed on every pass.
-        If sReplies <> audu Then
+        If sReplies <> s이전덧글 Then
             bNewReply = True
             bChanged = True
-            audu = sReplies
-            audv = sAll
-        ElseIf sAll <> audv Then
+            s이전덧글 = sReplies
+            s이전전체 = sAll
+        ElseIf sAll <> s이전전체 Then
             bChanged = True
-            audv = sAll
+            s이전전체 = sAll
         ElseIf dt덧글갱신결과.Rows.Count <= 1 Then
             bChanged = True
         End If
