@@ -48,24 +48,24 @@ Partial Public Class WONJANG
         '사원 동시입력에서 키는 거래처다 (사원코드 아님다)
         '통계조건이 Insert 와 다르다 : ck전체계정.checked 를 체크해제 & 통계조건을 살벌히 지킨다
         '즉, 검색하는 데이터가 Insert 와 같고, 반영하는 대상이 미수잔액에 더해진다
-        ascs = ""
+        s선택조건 = ""
         '조건 거래처 사원 품목
         If is거래처전체 And is사원전체 And is품목전체 Then '기본
-            ascs = ""
+            s선택조건 = ""
         ElseIf i선택거래처코드 > 0 And is사원전체 And is품목전체 Then '거래처 조건
-            ascs = " AND ( " & sql거래처 & ")"
+            s선택조건 = " AND ( " & sql거래처 & ")"
         ElseIf i선택사원코드 > 0 And is거래처전체 And is품목전체 Then '사원조건
-            ascs = " AND K.사원 = " & i선택사원코드
+            s선택조건 = " AND K.사원 = " & i선택사원코드
         ElseIf i선택품목코드 > 0 And is거래처전체 And is사원전체 Then '품목조건
-            ascs = " AND F.품목 = " & i선택품목코드
+            s선택조건 = " AND F.품목 = " & i선택품목코드
         ElseIf i선택거래처코드 > 0 And i선택사원코드 > 0 And i선택품목코드 > 0 Then
-            ascs = " AND ( " & sql거래처 & ") AND K.사원 = " & i선택사원코드 & " AND F.품목 = " & i선택품목코드 & " "
+            s선택조건 = " AND ( " & sql거래처 & ") AND K.사원 = " & i선택사원코드 & " AND F.품목 = " & i선택품목코드 & " "
         ElseIf i선택거래처코드 > 0 And i선택사원코드 > 0 And is품목전체 Then
-            ascs = " AND ( " & sql거래처 & ") AND K.사원 = " & i선택사원코드 & " "
+            s선택조건 = " AND ( " & sql거래처 & ") AND K.사원 = " & i선택사원코드 & " "
         ElseIf i선택거래처코드 > 0 And i선택품목코드 > 0 And is사원전체 Then
-            ascs = " AND ( " & sql거래처 & ") AND F.품목 = " & i선택품목코드 & " "
+            s선택조건 = " AND ( " & sql거래처 & ") AND F.품목 = " & i선택품목코드 & " "
         ElseIf i선택사원코드 > 0 And i선택품목코드 > 0 And is거래처전체 Then
-            ascs = " AND K.사원 = " & i선택사원코드 & " AND F.품목 = " & i선택품목코드 & " "
+            s선택조건 = " AND K.사원 = " & i선택사원코드 & " AND F.품목 = " & i선택품목코드 & " "
         End If
 
         cn조회 = New OleDbConnection(config.ConnStr)
@@ -295,7 +295,7 @@ Partial Public Class WONJANG
                     "A.최소발주잔량,A.단위발주단위,A.재고량,A.출고관리1,A.출고관리2,A.출고관리3,A.출고관리4,A.출고관리5,A.출고관리6,A.출고관리7," & _
                     "B.거래처건강3,B.거래처건강4,B.거래처건강5,B.거래처건강6,B.거래처건강7,B.거래처건강8,C.코드 AS [6]," & _
                     "S.번호,S.비밀번호,S.결재자번호,S.소속,S.사원명,S.사원사번 FROM " & sql원장
-                sql = sql원장 & " LEFT OUTER JOIN 원장" & cYY(i) & " O ON K.전표 = O.전표 AND K.순번 = O.순번 WHERE K.일자 BETWEEN '" & asak & "' AND '" & asal & "' " & sub조인조건 & sql컬럼합 & ascs & " ORDER BY K.일자 " & sql정렬외부
+                sql = sql원장 & " LEFT OUTER JOIN 원장" & cYY(i) & " O ON K.전표 = O.전표 AND K.순번 = O.순번 WHERE K.일자 BETWEEN '" & asak & "' AND '" & asal & "' " & sub조인조건 & sql컬럼합 & s선택조건 & " ORDER BY K.일자 " & sql정렬외부
 
                 asdf = New OleDbDataAdapter(sql, cn조회)
                 Try
@@ -315,7 +315,7 @@ Partial Public Class WONJANG
             sql = "SELECT U.* FROM (SELECT " & sql불일치 & " FROM (" & UNION_ALL_전표(asam, asan, "K", 1) & _
                 ") AS K WHERE ( K.일자 BETWEEN '" & asak & "' AND '" & asal & "' " & STRT(sub조인조건, "K.", "") & _
                 ") ) AS U LEFT OUTER JOIN 품목 F ON U.품목 = F.품목 LEFT OUTER JOIN 거래처 A ON U.거래처A = A.코드 LEFT OUTER JOIN 거래처 B ON U.거래처B = B.코드 LEFT OUTER JOIN 거래처 C ON U.거래처C = C.코드 LEFT OUTER JOIN 사원 S ON U.사원 = S.코드 WHERE ( 0<1 " & _
-                sql컬럼합 & ascs & " ) ORDER BY U.일자 " & sql정렬외부
+                sql컬럼합 & s선택조건 & " ) ORDER BY U.일자 " & sql정렬외부
             asdf = New OleDbDataAdapter(sql, cn조회)
             Try
                 asdf.Fill(ascw)
@@ -357,8 +357,8 @@ Partial Public Class WONJANG
             End If
         End If
 
-        asda = New DataView(ascw)
-        asda.RowStateFilter = DataViewRowState.CurrentRows
+        dv원장 = New DataView(ascw)
+        dv원장.RowStateFilter = DataViewRowState.CurrentRows
 
         asdb = New DataView(ascw)
         asdb.RowStateFilter = DataViewRowState.CurrentRows
@@ -470,12 +470,12 @@ Partial Public Class WONJANG
         cntCOUNT = ascw.Rows.Count * 2
 
         PBar1.Maximum = cntCOUNT
-        arwp = 0
+        i진행수 = 0
 
         Cursor = Cursors.Arrow '우선 이거라도
-        For ir = 0 To asda.Count - 1
-            arwp += 1
-            row = asda.Item(ir)
+        For ir = 0 To dv원장.Count - 1
+            i진행수 += 1
+            row = dv원장.Item(ir)
             s전표 = row.Item("전표")
             i순번 = row.Item("순번")
             arwk = row.Item("D")
@@ -543,7 +543,7 @@ Partial Public Class WONJANG
                 End If
             End If
 
-            st순번 = NullToStr(asda.Item(ir).Item("순번"))
+            st순번 = NullToStr(dv원장.Item(ir).Item("순번"))
 
             If tf AndAlso ck이력제.Checked AndAlso cb이력제.SelectedIndex = 1 Then
                 If drLEFT(st순번, 6).Trim.Length < 5 OrElse drLEFT(st순번, 2) <> "19" Then
@@ -653,7 +653,7 @@ Partial Public Class WONJANG
                 idxF품목 = dt품목.DefaultView.Find(i품목)
                 If idxF품목 > -1 Then
                     Dim rofm As DataRowView
-                    rofm = asda.Item(ir)
+                    rofm = dv원장.Item(ir)
                     arwj = rofm.Item("품목분류")
                     If Not PART_FOUND(i품목, arwj) Then tf = False
                     tf = tf AndAlso (ck상품.Checked AndAlso (rofm.Item("품목속성") <= 0 OrElse rofm.Item("품목속성") > 5) OrElse
@@ -677,7 +677,7 @@ Partial Public Class WONJANG
             End If
 
             If tf Then
-                Dim ro As DataRowView = asda.Item(ir)
+                Dim ro As DataRowView = dv원장.Item(ir)
                 arwu.Add(ro.Item("내역")) : arwy.Add(ro.Item("계정")) : arwz.Add(ro.Item("상대계정")) : arxa.Add(ro.Item("K계정")) : arxh.Add(ro.Item("출고인원")) : arxi.Add(ro.Item("출고경과시간"))
                 arxj.Add(ro.Item("출고일시")) : arxk.Add(ro.Item("출고지점")) : arxl.Add(ro.Item("소비가"))
                 arwv.Add(ro.Item("포장")) : arww.Add(ro.Item("순서")) : arwx.Add(NullToStr(ro.Item("수발주")))
@@ -1012,7 +1012,7 @@ Partial Public Class WONJANG
         '전표순번 중복자료제거
 
         While i현재행 <= arwu.Count - 1
-            arwp += 1
+            i진행수 += 1
             F현재행읽기(i현재행)
 
             lgr.Add(s전표 & drSTR(i순번, 6))

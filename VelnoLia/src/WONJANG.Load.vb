@@ -366,8 +366,8 @@ NEXTPROG:
     Private Sub 진행표시()
         ' A Maximum of zero or less would divide by zero below, and a Value above Maximum
         ' would throw, so both cases are skipped. For example, 30 of 120 shows 25 percent.
-        If PBar1.Maximum <= 0 Or arwp > PBar1.Maximum Then Exit Sub
-        PBar1.Value = arwp
+        If PBar1.Maximum <= 0 Or i진행수 > PBar1.Maximum Then Exit Sub
+        PBar1.Value = i진행수
         lbPer.Text = ROUND(PBar1.Value / PBar1.Maximum * 100, 1) & foFOXA75
     End Sub
     ''' <summary>
@@ -419,7 +419,7 @@ NEXTPROG:
         ' F라이트제한 runs after all enable settings so its limits take precedence. Progress is
         ' then reset to zero and redrawn.
         F라이트제한()
-        arwp = 0
+        i진행수 = 0
         진행표시()
 NEXTPROG:
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class WONJANG
     ''' unchanged.
     ''' </summary>
     Private is옵션색상사용 As Boolean
-    Private asca As Integer
+    Private i출력행 As Integer
 
     Private Sub 출력조건_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck일계출력.CheckedChanged, ck월계출력.CheckedChanged, ck전체.CheckedChanged, ck수량.CheckedChanged, ck단가.CheckedChanged, ck금액.CheckedChanged, ck적요.CheckedChanged, ckVAT.CheckedChanged, ck단가0.CheckedChanged, ck로트.CheckedChanged, rd관리비선택.CheckedChanged, rd전체관리비.CheckedChanged, rd매입장.CheckedChanged, rd매출장.CheckedChanged, rd기타.CheckedChanged, ck전체계정.CheckedChanged, rdAND.CheckedChanged, rdOR.CheckedChanged, ck수량마이너스.CheckedChanged, ck지점거래포함.CheckedChanged, ck현금대체합산.CheckedChanged, ck개별거래처.CheckedChanged, ck개별사원.CheckedChanged, ck개별품목.CheckedChanged, ck외부파일작성용.CheckedChanged, rd본지점.CheckedChanged, rd지점.CheckedChanged, rd본사.CheckedChanged, ck구분선표시.CheckedChanged, ck반제품.CheckedChanged, ck재공품.CheckedChanged, ck부재료.CheckedChanged, ck원재료.CheckedChanged, ck제품.CheckedChanged, ck상품.CheckedChanged, ck예비.CheckedChanged, ck면세.CheckedChanged, ck과세.CheckedChanged, ck영세.CheckedChanged, ck부가0아님.CheckedChanged, ck한건소계표시.CheckedChanged, ck수량플러스.CheckedChanged, ck제조전표부품표시.CheckedChanged, ck수신처검색.CheckedChanged, ck발신처검색.CheckedChanged, ck건계출력.CheckedChanged, ck동일품명합산_brinoVia.CheckedChanged, ck이력제.CheckedChanged, ck품목별집계.CheckedChanged, ck견적수발주표시.CheckedChanged, rd소비가기준체크_초과.CheckedChanged, rd소비가기준체크_미만.CheckedChanged, rd소비가기준체크_동일.CheckedChanged, ck소비가기준체크.CheckedChanged
         ' Ignore events fired before the gate is opened.
@@ -175,42 +175,42 @@ Partial Public Class WONJANG
             ' is added.
             If s계정 <> split(0) Then
                 If ks <> 0 Then
-                    frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
+                    frm출력.fpS.Cells(i출력행, 1).Text = frm출력.fpS.Cells(i출력행, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
                     ks = 0
                 End If
                 frm출력.fpS.RowCount += 1
-                asca = frm출력.fpS.RowCount - 1
-                frm출력.fpS.Cells(asca, 0).Font = CType(ff, System.Drawing.Font)
-                frm출력.fpS.Cells(asca, 0).Text = split(0)
+                i출력행 = frm출력.fpS.RowCount - 1
+                frm출력.fpS.Cells(i출력행, 0).Font = CType(ff, System.Drawing.Font)
+                frm출력.fpS.Cells(i출력행, 0).Text = split(0)
                 s계정 = split(0)
             End If
             ' The same flush-and-heading step repeats for each change of affiliation, so a
             ' subtotal covers one affiliation within one account.
             If s소속 <> split(2) Then
                 If ks <> 0 Then
-                    frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
+                    frm출력.fpS.Cells(i출력행, 1).Text = frm출력.fpS.Cells(i출력행, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
                     ks = 0
                 End If
                 frm출력.fpS.RowCount += 1
-                asca = frm출력.fpS.RowCount - 1
-                frm출력.fpS.Cells(asca, 0).Text = split(2)
+                i출력행 = frm출력.fpS.RowCount - 1
+                frm출력.fpS.Cells(i출력행, 0).Text = split(2)
                 s소속 = split(2)
             End If
-            s거래처 = frm출력.fpS.Cells(asca, 1).Text & " " & split(3)
+            s거래처 = frm출력.fpS.Cells(i출력행, 1).Text & " " & split(3)
             ' Wrap check: if the row holds 65 characters and split(3) is 10, then 65 + 1 + 10 = 76
             ' > 70, so a new row is started and the text begins there with a leading space.
             If s거래처.Length > 행길이 Then
                 frm출력.fpS.RowCount += 1
-                asca = frm출력.fpS.RowCount - 1
+                i출력행 = frm출력.fpS.RowCount - 1
             End If
-            frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " " & split(3)
+            frm출력.fpS.Cells(i출력행, 1).Text = frm출력.fpS.Cells(i출력행, 1).Text & " " & split(3)
             ' The numeric value of split(3), via util.drVAL, adds to the group subtotal shown in
             ' brackets when the group closes.
             ks = ks + util.drVAL(split(3), True)
         Next
         ' Flushes the last group's subtotal, which no heading change closed.
         If ks <> 0 Then
-            frm출력.fpS.Cells(asca, 1).Text = frm출력.fpS.Cells(asca, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
+            frm출력.fpS.Cells(i출력행, 1).Text = frm출력.fpS.Cells(i출력행, 1).Text & " [" & util.TRA(ks, config.xxPICEA, "", -1, -1).Trim & "]"
         End If
         ' Marks the list as built.
         is출력완료 = True

@@ -467,35 +467,35 @@ Partial Public Class WONJANG
 		' Builds one block per distinct date key, in ascending order.
 		For p = 0 To asgjary3.Count - 1
 			frm출력.fpS.RowCount += 1
-			asca = frm출력.fpS.RowCount - 1
+			i출력행 = frm출력.fpS.RowCount - 1
 			For i = 0 To asgjcolsu - 1
 				' The first header row shows the part of each column header before the separator.
 				asgjsp = util.drSPLIT(frm출력.spFIELD(i, 0), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625740), 2, 1000)
-				frm출력.fpS.Cells(asca, i).Text = asgjsp(0)
+				frm출력.fpS.Cells(i출력행, i).Text = asgjsp(0)
 			Next
 			' The day cell shows the date key from its fourth character on, plus the weekday from
 			' util.YOIL; CDate requires the key to parse as a date.
-			frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625746), True)).Text = util.SUBS(asgjary3.Item(p), 4, 10000000) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625756) & util.YOIL(util.DTOC(CDate(asgjary3.Item(p)), False, 0), False) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625762)
+			frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625746), True)).Text = util.SUBS(asgjary3.Item(p), 4, 10000000) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625756) & util.YOIL(util.DTOC(CDate(asgjary3.Item(p)), False, 0), False) & enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625762)
 			
 			frm출력.fpS.RowCount += 1
-			asca = frm출력.fpS.RowCount - 1
+			i출력행 = frm출력.fpS.RowCount - 1
 			For i = 0 To asgjcolsu - 1
 				asgjsp = util.drSPLIT(frm출력.spFIELD(i, 0), enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625768), 0, 1000)
 				
 				' A two-part header shows its second part on the second row; a one-part header
 				' instead spans both rows, except in column 2.
 				If asgjsp.Length = 2 Then
-					frm출력.fpS.Cells(asca, i).Text = asgjsp(1)
+					frm출력.fpS.Cells(i출력행, i).Text = asgjsp(1)
 				Else
 					If i <> 2 Then
-						frm출력.fpS.Cells(asca - 1, i).RowSpan = 2
+						frm출력.fpS.Cells(i출력행 - 1, i).RowSpan = 2
 					End If
 				End If
 			Next
-			frm출력.fpS.Cells(asca, 0).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625774)
-			frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625782), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625792)
+			frm출력.fpS.Cells(i출력행, 0).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625774)
+			frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625782), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625792)
 			' Draws lines only at the top and bottom of the two header rows, across all columns.
-			frm출력.fpS.Cells(asca - 1, 0, asca, asgjcolsu - 1).Border = New LineBorder(System.Drawing.Color.Black, 1, False, True, False, True)
+			frm출력.fpS.Cells(i출력행 - 1, 0, i출력행, asgjcolsu - 1).Border = New LineBorder(System.Drawing.Color.Black, 1, False, True, False, True)
 			
 			asgjp4old = ""
 			util.AFILL(asgjjanmon, 0)
@@ -523,46 +523,46 @@ Partial Public Class WONJANG
 					' 150, then a new row with 30.
 					If asgjp4old <> aby(1) & aby(3) Then
 						asgjp4old = aby(1) & aby(3)
-						frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625810), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625818), -1, -1)
+						frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625810), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625818), -1, -1)
 						asgjjanmon1 = 0
 						frm출력.fpS.RowCount += 1
-						asca = frm출력.fpS.RowCount - 1
-					ElseIf frm출력.fpS.Cells(asca, 3 + ascb).Text <> "" Then
-						frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625824), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625832), -1, -1)
+						i출력행 = frm출력.fpS.RowCount - 1
+					ElseIf frm출력.fpS.Cells(i출력행, 3 + ascb).Text <> "" Then
+						frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625824), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625832), -1, -1)
 						asgjjanmon1 = 0
 						frm출력.fpS.RowCount += 1
-						asca = frm출력.fpS.RowCount - 1
+						i출력행 = frm출력.fpS.RowCount - 1
 					End If
-					frm출력.fpS.Cells(asca, 3 + ascb).Text = util.TRA(d행수량, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625838), -1, -1)
+					frm출력.fpS.Cells(i출력행, 3 + ascb).Text = util.TRA(d행수량, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625838), -1, -1)
 					' Adds the amount both to its column's day subtotal and to the current row's
 					' total.
 					asgjjanmon(ascb) += d행수량
 					asgjjanmon1 = asgjjanmon1 + d행수량
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625844), True)).Text = aby(1)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625852), True)).Text = aby(2)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625866), True)).Text = aby(3)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625876), True)).Text = aby(8)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625886), True)).Text = aby(9)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625896), True)).Text = aby(10)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625908), True)).Text = aby(11)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625916), True)).Text = aby(12)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625930), True)).Text = aby(13)
-					frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625940), True)).Text = aby(14)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625844), True)).Text = aby(1)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625852), True)).Text = aby(2)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625866), True)).Text = aby(3)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625876), True)).Text = aby(8)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625886), True)).Text = aby(9)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625896), True)).Text = aby(10)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625908), True)).Text = aby(11)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625916), True)).Text = aby(12)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625930), True)).Text = aby(13)
+					frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625940), True)).Text = aby(14)
 				End If
 				' This is rewritten on every pass, so the last data row of the day ends with its
 				' own running total; in the example above it shows 30.
-				frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625950), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625958), -1, -1)
+				frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625950), True)).Text = util.TRA(asgjjanmon1, config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625958), -1, -1)
 				
 			Next
 			
 			' Leaves one blank row and puts the subtotal row after it; in the example, group 0
 			' shows 130 and group 1 shows 50.
 			frm출력.fpS.RowCount += 2
-			asca = frm출력.fpS.RowCount - 1
+			i출력행 = frm출력.fpS.RowCount - 1
 			
-			frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625964), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625974)
+			frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625964), True)).Text = enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625974)
 			For j = 0 To asgjpartary.Count - 1
-				frm출력.fpS.Cells(asca, 3 + j).Text = util.TRA(asgjjanmon(j), config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625982), -1, -1)
+				frm출력.fpS.Cells(i출력행, 3 + j).Text = util.TRA(asgjjanmon(j), config.xxPICEA, enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625982), -1, -1)
 			Next
 		Next
 		
@@ -571,11 +571,11 @@ Partial Public Class WONJANG
 		' asgji its length, and the span is set when the text changes. For texts a, a, a, b, row 0
 		' spans 3 rows and row 3 starts a new run.
 		asgjty = ""
-		For asca = 0 To frm출력.fpS.RowCount - 1
-			If asgjty = frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625988), True)).Text Then
+		For i출력행 = 0 To frm출력.fpS.RowCount - 1
+			If asgjty = frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625988), True)).Text Then
 			Else
-				asgjty = frm출력.fpS.Cells(asca, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625996), True)).Text
-				If asca > 0 Then
+				asgjty = frm출력.fpS.Cells(i출력행, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3625996), True)).Text
+				If i출력행 > 0 Then
 					frm출력.fpS.Cells(asgjrowst, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626004), True)).RowSpan = asgji
 					' Spans of more than one row are top-aligned unless the cell holds one
 					' specific text.
@@ -583,7 +583,7 @@ Partial Public Class WONJANG
 						frm출력.fpS.Cells(asgjrowst, frm출력.pos(enOkNhWuVuCNOPbMVj.eaFkVdCf4(3626028), True)).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top
 					End If
 				End If
-				asgjrowst = asca
+				asgjrowst = i출력행
 				asgji = 0
 			End If
 			asgji = asgji + 1

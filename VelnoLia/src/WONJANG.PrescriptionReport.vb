@@ -535,9 +535,9 @@ Partial Public Class WONJANG
                 ' The record count is an upper bound on rows, because several records can share a
                 ' row. The real count is set after the fill.
                 .fp.Sheets(ar보험번호).RowCount = ar부서.Count
-                ' asca is the last row used, where -1 means none yet. It is reset per sheet
+                ' i출력행 is the last row used, where -1 means none yet. It is reset per sheet
                 ' together with the group and item keys and counters.
-                asca = -1
+                i출력행 = -1
                 sp = ""
                 px = ""
                 병열번호 = 0
@@ -580,15 +580,15 @@ Partial Public Class WONJANG
                         ' row's day cell is still empty; otherwise a new row is opened. For days
                         ' d1, d2, d1, the first d1 opens row 0, d2 reuses row 0 and the second d1
                         ' opens row 1.
-                        If asca > -1 AndAlso bNEW2 = False AndAlso .Cells(아이템시작번호, i월 + i년월).Text = "" Then
+                        If i출력행 > -1 AndAlso bNEW2 = False AndAlso .Cells(아이템시작번호, i월 + i년월).Text = "" Then
                             CUR = 아이템시작번호
                             If .Cells(CUR, 0).Text = "" Then
                                 기증열번호 += 1
                                 아이템열번호 += 1
                             End If
                         Else
-                            asca += 1
-                            CUR = asca
+                            i출력행 += 1
+                            CUR = i출력행
                             기증열번호 += 1
                             아이템열번호 += 1
                         End If
@@ -632,16 +632,16 @@ Partial Public Class WONJANG
                 Next
 
                 ' The sheet is cut to the rows actually used.
-                .fp.Sheets(ar보험번호).RowCount = asca + 1
+                .fp.Sheets(ar보험번호).RowCount = i출력행 + 1
 
-                ' asca is reused as the row counter here. Each row's column 5 gets the sum of its
+                ' i출력행 is reused as the row counter here. Each row's column 5 gets the sum of its
                 ' day columns; a row with 2 on one day and 3 on another shows 5.
-                For asca = 0 To .fp.Sheets(ar보험번호).RowCount - 1
+                For i출력행 = 0 To .fp.Sheets(ar보험번호).RowCount - 1
                     금액 = 0
                     For c As Integer = i월 To i월 + ar년월.Length - 1
-                        금액 += util.drVAL(.fp.Sheets(ar보험번호).Cells(asca, c).Text, True)
+                        금액 += util.drVAL(.fp.Sheets(ar보험번호).Cells(i출력행, c).Text, True)
                     Next
-                    .fp.Sheets(ar보험번호).Cells(asca, 5).Text = util.TRA(금액, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624236), -1, -1).Trim
+                    .fp.Sheets(ar보험번호).Cells(i출력행, 5).Text = util.TRA(금액, config.xxPICEA, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3624236), -1, -1).Trim
                 Next
 
             Next '보험 SHEET

@@ -39,7 +39,7 @@ Partial Public Class WONJANG
     Private arwj As Integer
     Private arwl As Integer
     Private arwm As Integer
-    Private arwp As Integer
+    Private i진행수 As Integer
     Private arwr As Integer
     ''' <summary>
     ''' ArrayList stores every element as Object, boxing numbers and Decimals. With Option Strict
@@ -170,13 +170,13 @@ Partial Public Class WONJANG
     ''' More string fields, each Nothing until assigned. Concatenating Nothing with &amp; yields the
     ''' other operand, so building text from them does not throw.
     ''' </summary>
-    Private ascs As String
+    Private s선택조건 As String
     ''' <summary>
     ''' A DataView shows a filtered and sorted window over its table's rows. It reflects later
     ''' changes to that table, and changing RowFilter or Sort does not copy or alter the underlying
     ''' rows.
     ''' </summary>
-    Private asda As DataView
+    Private dv원장 As DataView
     Private asdb As DataView
     ''' <summary>
     ''' Two more flags, False by default.
