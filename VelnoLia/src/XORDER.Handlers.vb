@@ -194,9 +194,9 @@ Partial Public Class XORDER
 
         Dim j As Integer = fpS.ActiveRowIndex
         강제완료수 = 0
-        ' The active row is stored in autx before the empty-grid check, so autx changes even when
+        ' The active row is stored in i재선택행 before the empty-grid check, so i재선택행 changes even when
         ' nothing follows.
-        autx = j
+        i재선택행 = j
 
         If fpS.RowCount = 0 Then Exit Sub
 
@@ -262,7 +262,7 @@ Partial Public Class XORDER
             Dim oda As OleDb.OleDbDataAdapter
             Dim ex As Exception
 
-            autx = iROW
+            i재선택행 = iROW
 
             If e.Button = MouseButtons.Right Then
                 ' A right click also moves the active cell to the clicked row, which the context
@@ -310,7 +310,7 @@ Partial Public Class XORDER
 
         Dim j As Integer = fpS.ActiveRowIndex
         i = 0
-        autx = j
+        i재선택행 = j
 
         If fpS.RowCount = 0 Then Exit Sub
 

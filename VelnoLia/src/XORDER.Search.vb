@@ -271,7 +271,7 @@ Partial Public Class XORDER
             End If
         End If
         If Item.ShowDialog() = DialogResult.OK Then
-            autx = Item.n커서위치 : auty = Item.NewCode
+            i재선택행 = Item.n커서위치 : i재선택코드 = Item.NewCode
             ' In the single-line If, the Else branch contains both F주문목록읽기() and F주문내역읽기(""). Per-order
             ' mode calls only F주문품목요약().
             If ck건별조회.Checked Then F주문품목요약() Else F주문목록읽기() : F주문내역읽기("")
@@ -299,7 +299,7 @@ Partial Public Class XORDER
             Item.tb사원.ReadOnly = True
         End If
         If Item.ShowDialog() = DialogResult.OK Then
-            autx = Item.n커서위치 : auty = Item.NewCode
+            i재선택행 = Item.n커서위치 : i재선택코드 = Item.NewCode
             ' Reloads by the same route as after an add: F주문품목요약() in per-order mode, otherwise
             ' F주문목록읽기() followed by F주문내역읽기("").
             If ck건별조회.Checked Then F주문품목요약() Else F주문목록읽기() : F주문내역읽기("")

@@ -6,14 +6,14 @@ Imports ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj
 Partial Public Class XORDER
     Inherits System.Windows.Forms.Form
 
-    Dim autj As String
-    Dim autk As String
+    Dim s조회시작일 As String
+    Dim s조회종료일 As String
     Dim auto As String = eaFkVdCf4("XORDER.auto")
     Dim autr As String = eaFkVdCf4("XORDER.autr")
-    Dim autx As Integer
-    Dim auty As Integer
-    Dim auub As DataTable
-    Dim auuc As DataTable
+    Dim i재선택행 As Integer
+    Dim i재선택코드 As Integer
+    Dim dt주문내역 As DataTable
+    Dim dt주문목록 As DataTable
 
     ''' <summary>
     ''' Restores the form from two saved strings made of fixed-width fields. It reads the first with
@@ -92,7 +92,7 @@ Partial Public Class XORDER
     End Sub
     ''' <summary>
     ''' Fills FpGTITS with one row per online order in the dt1–dt2 range that has at least one
-    ''' matching work-order row. The orders go into auuc and the work orders into WorkDT. The
+    ''' matching work-order row. The orders go into dt주문목록 and the work orders into WorkDT. The
     ''' work-order quantities are totalled per order, and the order's status is coloured by F주문상태표시.
     ''' </summary>
     Private Sub F주문목록읽기()
@@ -119,28 +119,28 @@ Partial Public Class XORDER
 
             ' Both dates are kept in fields as text, so the queries and F주문내역읽기 share the same range
             ' format.
-            autj = util.DTOC(dt1.Value, False, 0)
-            autk = util.DTOC(dt2.Value, False, 0)
+            s조회시작일 = util.DTOC(dt1.Value, False, 0)
+            s조회종료일 = util.DTOC(dt2.Value, False, 0)
 
-            sql = eaFkVdCf4(3835762) & DGTT & eaFkVdCf4(3836250) & util.YEAR4(autj) & eaFkVdCf4(3836286) & util.YEAR4(autk) & eaFkVdCf4(3836324)
-            da = New OleDb.OleDbDataAdapter(sql, objConn) : auuc = New DataTable : da.Fill(auuc)
+            sql = eaFkVdCf4(3835762) & DGTT & eaFkVdCf4(3836250) & util.YEAR4(s조회시작일) & eaFkVdCf4(3836286) & util.YEAR4(s조회종료일) & eaFkVdCf4(3836324)
+            da = New OleDb.OleDbDataAdapter(sql, objConn) : dt주문목록 = New DataTable : da.Fill(dt주문목록)
 
             ' The hide-completed option narrows only the work-order query. Orders still load, but
             ' an order whose work rows are all excluded gets no grid row.
             sql3 = "" : If ctm완료된내역숨기기.Checked Then sql3 = eaFkVdCf4(3836466)
-            sql = eaFkVdCf4(3836498) & s주문테이블 & eaFkVdCf4(3836642) & autj & eaFkVdCf4(3836784) & autk & eaFkVdCf4(3836822) & sql3 & eaFkVdCf4(3836828)
+            sql = eaFkVdCf4(3836498) & s주문테이블 & eaFkVdCf4(3836642) & s조회시작일 & eaFkVdCf4(3836784) & s조회종료일 & eaFkVdCf4(3836822) & sql3 & eaFkVdCf4(3836828)
             da = New OleDb.OleDbDataAdapter(sql, objConn) : WorkDT = New DataTable : da.Fill(WorkDT)
             objConn.Close()
 
             With FpGTITS
                 .RowCount = 0
-                ' Status filtering by cb온라인수주 applies only when WORK is 2. auuc is a new table on
+                ' Status filtering by cb온라인수주 applies only when WORK is 2. dt주문목록 is a new table on
                 ' every call, so otherwise its view is unfiltered.
                 If WORK = 2 Then
                     Select Case cb온라인수주.SelectedIndex
-                        Case 0 : auuc.DefaultView.RowFilter = Nothing
-                        Case 1 : auuc.DefaultView.RowFilter = eaFkVdCf4(3836872)
-                        Case 2 : auuc.DefaultView.RowFilter = eaFkVdCf4(3836996)
+                        Case 0 : dt주문목록.DefaultView.RowFilter = Nothing
+                        Case 1 : dt주문목록.DefaultView.RowFilter = eaFkVdCf4(3836872)
+                        Case 2 : dt주문목록.DefaultView.RowFilter = eaFkVdCf4(3836996)
                     End Select
                 End If
                 ' DefaultView.Find searches on this sort key. The sort also places rows with the
@@ -148,8 +148,8 @@ Partial Public Class XORDER
                 ' block.
                 WorkDT.DefaultView.Sort = eaFkVdCf4(3837126)
 
-                For r = 0 To auuc.DefaultView.Count - 1
-                    With auuc.DefaultView(r)
+                For r = 0 To dt주문목록.DefaultView.Count - 1
+                    With dt주문목록.DefaultView(r)
                         KEY = util.NullToStr(.Item(eaFkVdCf4(3837144))) : ISSUED = util.NullToStr(.Item(eaFkVdCf4(3837162)))
                         ' KEY2 starts as the first 8 characters of ISSUED and is replaced by the
                         ' first matched work row's value when one exists.
@@ -176,28 +176,28 @@ Partial Public Class XORDER
                                 ' Every cell is located by column name through fpu온라인수주.pos, so the
                                 ' column order in the grid does not matter here.
                                 .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837260), True, True)).Text = KEY
-                                Call F주문상태표시(r1, util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837272))))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837284), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837294)))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837310), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837322)))
+                                Call F주문상태표시(r1, util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837272))))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837284), True, True)).Text = util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837294)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837310), True, True)).Text = util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837322)))
                                 .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837340), True, True)).Text = 지시코드
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837348), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837360))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837348), True, True)).Text = dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837360))
                                 .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837374), True, True)).Text = util.YEAR4(KEY2)
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837386), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837398)))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837422), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837434)))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837450), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837458))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837386), True, True)).Text = util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837398)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837422), True, True)).Text = util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837434)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837450), True, True)).Text = dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837458))
                                 ' The totals are formatted by util.TRG using config.xxPICEA.
                                 .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837468), True, True)).Text = util.TRG(SUM1, config.xxPICEA, eaFkVdCf4(3837480))
                                 .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837486), True, True)).Text = util.TRG(SUM2, config.xxPICEA, eaFkVdCf4(3837498))
                                 .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837504), True, True)).Text = util.TRG(SUM3, config.xxPICEA, eaFkVdCf4(3837516))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837522), True, True)).Text = MainUt.KSTR2(CInt(auuc.DefaultView(r).Item(eaFkVdCf4(3837530))), 0)
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837542), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837552)))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837562), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837572)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837522), True, True)).Text = MainUt.KSTR2(CInt(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837530))), 0)
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837542), True, True)).Text = util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837552)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837562), True, True)).Text = util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837572)))
                                 ' The header name for this column is built through config.SaName,
                                 ' not written as a fixed name.
-                                .Cells(r1, fpu온라인수주.pos(config.SaName(eaFkVdCf4(3837582)), True, True)).Text = util.NullToStr(auuc.DefaultView(r).Item(eaFkVdCf4(3837590)))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837606), True, True)).Text = auuc.DefaultView(r).Item(eaFkVdCf4(3837624))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837646), True, True)).Text = util.NullToNum(auuc.DefaultView(r).Item(eaFkVdCf4(3837658)))
-                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837674), True, True)).Text = util.NullToNum(auuc.DefaultView(r).Item(eaFkVdCf4(3837682)))
+                                .Cells(r1, fpu온라인수주.pos(config.SaName(eaFkVdCf4(3837582)), True, True)).Text = util.NullToStr(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837590)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837606), True, True)).Text = dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837624))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837646), True, True)).Text = util.NullToNum(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837658)))
+                                .Cells(r1, fpu온라인수주.pos(eaFkVdCf4(3837674), True, True)).Text = util.NullToNum(dt주문목록.DefaultView(r).Item(eaFkVdCf4(3837682)))
                             End With
                         End If
                     End With
@@ -237,12 +237,12 @@ Partial Public Class XORDER
 
     '【온라인수주】
     Private Sub F주문내역읽기(a As String)
-        ' Loads order lines for the dt1–dt2 range into auub and lists them in fpS, then reselects
+        ' Loads order lines for the dt1–dt2 range into dt주문내역 and lists them in fpS, then reselects
         ' a row. Argument a is the order key used in single-order mode. When a is empty, the key
         ' comes from the first row of FpGTITS.
         If e6EgGHlmH(20828) Then
             Cursor = Cursors.WaitCursor
-            autj = util.DTOC(dt1.Value, False, 0) : autk = util.DTOC(dt2.Value, False, 0)
+            s조회시작일 = util.DTOC(dt1.Value, False, 0) : s조회종료일 = util.DTOC(dt2.Value, False, 0)
             Dim i As Integer
             Dim 검색사건 As String
             Dim sql As String
@@ -262,19 +262,19 @@ Partial Public Class XORDER
 
             ' Uses the same date text and s주문테이블 as the order query in F주문목록읽기, so both grids cover the
             ' same range.
-            sql = eaFkVdCf4(3838058) & s주문테이블 & eaFkVdCf4(3838454) & autj & eaFkVdCf4(3838954) & autk & eaFkVdCf4(3838992) & 검색사건 & eaFkVdCf4(3838998)
-            da = New OleDb.OleDbDataAdapter(sql, objConn) : auub = New DataTable : da.Fill(auub)
+            sql = eaFkVdCf4(3838058) & s주문테이블 & eaFkVdCf4(3838454) & s조회시작일 & eaFkVdCf4(3838954) & s조회종료일 & eaFkVdCf4(3838992) & 검색사건 & eaFkVdCf4(3838998)
+            da = New OleDb.OleDbDataAdapter(sql, objConn) : dt주문내역 = New DataTable : da.Fill(dt주문내역)
 
-            ' The title shows autm followed by the unfiltered row count of auub.
-            Me.Text = autm & eaFkVdCf4(3839120) & auub.Rows.Count & eaFkVdCf4(3839142)
+            ' The title shows autm followed by the unfiltered row count of dt주문내역.
+            Me.Text = autm & eaFkVdCf4(3839120) & dt주문내역.Rows.Count & eaFkVdCf4(3839142)
             If pITEMCODE > 0 Then Me.Text += eaFkVdCf4(3839150) & pITEMCODE
             ' Status filtering is skipped in single-order mode, so the chosen order's lines always
             ' show regardless of cb온라인수주.
             If WORK = 2 AndAlso Not ck건별조회.Checked Then
                 Select Case cb온라인수주.SelectedIndex
-                    Case 0 : auub.DefaultView.RowFilter = Nothing
-                    Case 1 : auub.DefaultView.RowFilter = eaFkVdCf4(3839164)
-                    Case 2 : auub.DefaultView.RowFilter = eaFkVdCf4(3839288)
+                    Case 0 : dt주문내역.DefaultView.RowFilter = Nothing
+                    Case 1 : dt주문내역.DefaultView.RowFilter = eaFkVdCf4(3839164)
+                    Case 2 : dt주문내역.DefaultView.RowFilter = eaFkVdCf4(3839288)
                 End Select
             End If
 
@@ -282,33 +282,33 @@ Partial Public Class XORDER
             fpS.RowCount = 0
             ' The grid is sized to the filtered view, not the table, so rows hidden by RowFilter
             ' never appear.
-            fpS.RowCount = auub.DefaultView.Count
+            fpS.RowCount = dt주문내역.DefaultView.Count
 
             With Me
-                For i = 0 To auub.DefaultView.Count - 1
+                For i = 0 To dt주문내역.DefaultView.Count - 1
                     ' Grid row i is filled from view row i, so grid order follows the view order.
-                    F행쓰기(auub.DefaultView(i), i)
+                    F행쓰기(dt주문내역.DefaultView(i), i)
                 Next
                 ' Runs after every row is filled, called with placeholder sender and arguments.
                 cb정렬_SelectedIndexChanged(New Object, New System.EventArgs)
 
                 If fpS.RowCount > 0 Then
-                    ' When autx is -1 and auty is set, the code searches for the row whose column
-                    ' value equals auty. For example, with auty = 57 and a match at row 12, row 12
-                    ' is selected and centred, then autx becomes 12 and auty 0. If nothing
+                    ' When i재선택행 is -1 and i재선택코드 is set, the code searches for the row whose column
+                    ' value equals i재선택코드. For example, with i재선택코드 = 57 and a match at row 12, row 12
+                    ' is selected and centred, then i재선택행 becomes 12 and i재선택코드 0. If nothing
                     ' matches, no row is selected and both fields keep their values.
-                    If autx = -1 And auty > 0 Then
+                    If i재선택행 = -1 And i재선택코드 > 0 Then
                         For i = 0 To fpS.RowCount - 1
-                            If auty = fpS.Cells(i, fpu주문.pos(eaFkVdCf4(3839418), True, True)).Value Then
+                            If i재선택코드 = fpS.Cells(i, fpu주문.pos(eaFkVdCf4(3839418), True, True)).Value Then
                                 fpS.SetActiveCell(i, 0) : fpS.AddSelection(i, 0, 1, 1)
                                 fp.ShowRow(0, i, FarPoint.Win.Spread.VerticalPosition.Center)
-                                autx = i : auty = 0
+                                i재선택행 = i : i재선택코드 = 0
                                 Exit For
                             End If
                         Next
-                    ElseIf autx < fpS.RowCount Then
-                        fpS.SetActiveCell(autx, 0) : fpS.AddSelection(autx, 0, 1, 1)
-                        fp.ShowRow(0, autx, FarPoint.Win.Spread.VerticalPosition.Center)
+                    ElseIf i재선택행 < fpS.RowCount Then
+                        fpS.SetActiveCell(i재선택행, 0) : fpS.AddSelection(i재선택행, 0, 1, 1)
+                        fp.ShowRow(0, i재선택행, FarPoint.Win.Spread.VerticalPosition.Center)
                     Else
                         fpS.SetActiveCell(0, 0) : fpS.AddSelection(0, 0, 1, 1)
                         fp.ShowRow(0, 0, FarPoint.Win.Spread.VerticalPosition.Center)
