@@ -158,8 +158,8 @@ Partial Public Class GURMAN
         Select Case p기간
             Case "1"
                 ' 일별 추가 품목
-                urp = 0
-                urq = 0
+                m합계증가 = 0
+                m합계감소 = 0
                 urr = 0
                 urs = 0
                 urt = 0

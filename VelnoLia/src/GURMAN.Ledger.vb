@@ -11,7 +11,7 @@ Partial Public Class GURMAN
     ''' <summary>
     ''' Builds the ledger on sp from the rows of uzn in one forward pass, keeping running totals in
     ''' form-level fields that must already hold their starting values. m잔액 is the balance written
-    ''' on each row. urp, m누계증가 and m소계증가 add up amounts on the side that raises m잔액, and urq, m누계감소 and
+    ''' on each row. m합계증가, m누계증가 and m소계증가 add up amounts on the side that raises m잔액, and m합계감소, m누계감소 and
     ''' m소계감소 add up the side that lowers it. m소계증가 and m소계감소 are cleared at each group break, while m누계증가
     ''' and m누계감소 run to the end. m총잔액 is a separate balance that also takes in rows after the period
     ''' end.
@@ -42,9 +42,9 @@ Partial Public Class GURMAN
             'SHEET
             sp.RowCount = 0
             ' With no rows at all, the sheet gets only the carryover line. uqw(1) plus uro gives
-            ' the opening balance; a positive total is seeded into urj and urp, otherwise its
-            ' negation goes into urk and urq. Example: uqw(1)=100 and uro=-300 give m잔액=-200, so
-            ' urk=urq=200.
+            ' the opening balance; a positive total is seeded into m이월증가 and m합계증가, otherwise its
+            ' negation goes into m이월감소 and m합계감소. Example: uqw(1)=100 and uro=-300 give m잔액=-200, so
+            ' m이월감소=m합계감소=200.
             If uzn.Rows.Count = 0 Then
                 '이월이 있을때 이월잔액보관-------------------------------------
                 sp.RowCount += 1
@@ -57,12 +57,12 @@ Partial Public Class GURMAN
 
                 If (urh + uro) > 0 Then
                     m잔액 = urh + uro
-                    urj = m잔액
-                    urp = m잔액
+                    m이월증가 = m잔액
+                    m합계증가 = m잔액
                 Else
                     m잔액 = urh + uro
-                    urk = m잔액 * -1
-                    urq = m잔액 * -1
+                    m이월감소 = m잔액 * -1
+                    m합계감소 = m잔액 * -1
                 End If
                 ' m총잔액 starts from the same opening balance, so later postings, including those
                 ' after the period, build on it.
@@ -88,13 +88,13 @@ Partial Public Class GURMAN
                         urh = uqw(1)
                         If (urh + uro) > 0 Then
                             m잔액 = urh + uro
-                            urj = m잔액
-                            urp = m잔액
+                            m이월증가 = m잔액
+                            m합계증가 = m잔액
 
                         Else
                             m잔액 = urh + uro
-                            urk = m잔액 * -1
-                            urq = m잔액 * -1
+                            m이월감소 = m잔액 * -1
+                            m합계감소 = m잔액 * -1
 
                         End If
                         m총잔액 = m잔액
@@ -302,8 +302,8 @@ Partial Public Class GURMAN
                     ' in two conditions is handled by the earlier one. Here the amount goes to
                     ' both sides, leaving m잔액 unchanged.
                     If upv = 1 Or upv = 2 Or upv = 7 Or upv = 27 Or ((upv = 22 Or upv = 23) And mCust = upw) Then
-                        urp = urp + (dCHA1 + dCHA2)
-                        urq = urq + (dCHA1 + dCHA2)
+                        m합계증가 = m합계증가 + (dCHA1 + dCHA2)
+                        m합계감소 = m합계감소 + (dCHA1 + dCHA2)
                         m누계증가 = m누계증가 + (dCHA1 + dCHA2)
                         m누계감소 = m누계감소 + (dCHA1 + dCHA2)
                         m소계증가 = m소계증가 + (dCHA1 + dCHA2)
@@ -313,10 +313,10 @@ Partial Public Class GURMAN
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730194), True)).Text = util.TRG(dCHA1 + dCHA2, config.xxPICGUM, StringTable.Read(1730202))
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730208), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730216))
                     ElseIf (upv = 11 Or upv = 12) And mCust = upw And mCust = upx Then
-                        urp = urp + uqd
+                        m합계증가 = m합계증가 + uqd
                         m누계증가 = m누계증가 + uqd
                         m소계증가 = m소계증가 + uqd
-                        urq += uqd + uqe                              '할인이 있는 입고
+                        m합계감소 += uqd + uqe                              '할인이 있는 입고
                         m누계감소 += uqd + uqe
                         m소계감소 += uqd + uqe
 
@@ -326,7 +326,7 @@ Partial Public Class GURMAN
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730250), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730258))
                     ElseIf (upv = 12 Or upv = 28) And mCust = upw Or upv = 11 And mCust <> upw Or upv = 29 Then
                         m잔액 += uqd
-                        urp += uqd
+                        m합계증가 += uqd
                         m누계증가 += uqd
                         m소계증가 += uqd
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730264), True)).Text = util.TRG(uqd, config.xxPICGUM, StringTable.Read(1730272))
@@ -335,7 +335,7 @@ Partial Public Class GURMAN
                         sp.Cells(irow, uzp.pos(StringTable.Read(1730286), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730294))
                     ElseIf upv = 3 Or upv = 6 Or (upv = 24 And config.cfgFWORK = 31) Or (upv = 22 And mCust <> upw) Or (upv = 31 And mCust <> upw) Then
                         m잔액 = m잔액 + (dCHA1 + dCHA2)
-                        urp = urp + (dCHA1 + dCHA2)
+                        m합계증가 = m합계증가 + (dCHA1 + dCHA2)
 
                         m누계증가 = m누계증가 + (dCHA1 + dCHA2)
                         m소계증가 = m소계증가 + (dCHA1 + dCHA2)
@@ -346,7 +346,7 @@ Partial Public Class GURMAN
                     ElseIf upv = 9 Then
                         m잔액 = m잔액 + (dCHA1 + dCHA2)
                         If dCHA1 + dCHA2 > 0 Then
-                            urp = urp + (dCHA1 + dCHA2)
+                            m합계증가 = m합계증가 + (dCHA1 + dCHA2)
                             m누계증가 = m누계증가 + (dCHA1 + dCHA2)
                             m소계증가 = m소계증가 + (dCHA1 + dCHA2)
 
@@ -354,7 +354,7 @@ Partial Public Class GURMAN
                             sp.Cells(irow, uzp.pos(StringTable.Read(1730350), True)).Text = ""
                             sp.Cells(irow, uzp.pos(StringTable.Read(1730358), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730366))
                         Else
-                            urq += ((dCHA1 + dCHA2) * -1)
+                            m합계감소 += ((dCHA1 + dCHA2) * -1)
                             m누계감소 += ((dCHA1 + dCHA2) * -1)
                             m소계감소 += ((dCHA1 + dCHA2) * -1)
 
@@ -363,10 +363,10 @@ Partial Public Class GURMAN
                             sp.Cells(irow, uzp.pos(StringTable.Read(1730394), True)).Text = util.TRG(m잔액, config.xxPICGUM, StringTable.Read(1730402))
                         End If
                     ElseIf (upv = 11 Or upv = 12) And (mCust = upw And mCust = upx) Then
-                        urp = urp + (dCHA1 + dCHA2)
+                        m합계증가 = m합계증가 + (dCHA1 + dCHA2)
                         m누계증가 = m누계증가 + (dCHA1 + dCHA2)
                         m소계증가 = m소계증가 + (dCHA1 + dCHA2)
-                        urq = urq + (dCHA1 + dCHA2)
+                        m합계감소 = m합계감소 + (dCHA1 + dCHA2)
                         m누계감소 = m누계감소 + (dCHA1 + dCHA2)
                         m소계감소 = m소계감소 + (dCHA1 + dCHA2)
 
@@ -386,7 +386,7 @@ Partial Public Class GURMAN
                         ' config.svHAJO_JAN is 1 and mCust is upw. The summed amount lowers m잔액
                         ' and is added to the lowering side.
                         m잔액 = m잔액 - (dCHA1 + dCHA2)
-                        urq = urq + (dCHA1 + dCHA2)
+                        m합계감소 = m합계감소 + (dCHA1 + dCHA2)
                         m누계감소 = m누계감소 + (dCHA1 + dCHA2)
                         m소계감소 = m소계감소 + (dCHA1 + dCHA2)
 

@@ -13,21 +13,21 @@ Partial Public Class GURMAN
     ''' </summary>
     Dim uos, uot As String, upr As String, upv, upw, upx As Integer, uqa, uqd, uqe As Decimal, uqt As String, uqw() As Decimal
     ''' <summary>
-    ''' urp and urq collect the two sides of the period totals, m잔액 is the running balance opened
-    ''' from uqw(1) plus uro, and m총잔액 is the current balance; urj and urk are subtracted from urp
-    ''' and urq in the totals row.
+    ''' m합계증가 and m합계감소 collect the two sides of the period totals, m잔액 is the running balance opened
+    ''' from uqw(1) plus uro, and m총잔액 is the current balance; m이월증가 and m이월감소 are subtracted from m합계증가
+    ''' and m합계감소 in the totals row.
     ''' </summary>
-    Dim m잔액 As Decimal, m총잔액 As Decimal, urh As Decimal, uri As Decimal, urj As Decimal, urk As Decimal, uro As Decimal, urp As Decimal, urq As Decimal
+    Dim m잔액 As Decimal, m총잔액 As Decimal, urh As Decimal, uri As Decimal, m이월증가 As Decimal, m이월감소 As Decimal, uro As Decimal, m합계증가 As Decimal, m합계감소 As Decimal
     ''' <summary>
-    ''' Each transaction type keeps an amount, a count and a summed uqa in the uw*, ux* and uy*
-    ''' groups; from type 19 on the letters shift one step, so type 19 uses uxa, uya and uza.
+    ''' Each transaction type keeps an amount, a count and a summed uqa in its m구분*금액, m구분*건수
+    ''' and m구분*수량 fields, so type 19 uses m구분19금액, m구분19건수 and m구분19수량.
     ''' </summary>
-    Dim uwf As Boolean, uwk As Decimal, uwl As Decimal, uwm As Decimal, uwn As Decimal, uwo As Decimal, uwr As Decimal, uws As Decimal, uwt As Decimal, uwu As Decimal, uwv As Decimal, uww As Decimal, uwx As Decimal, uwy As Decimal, uwz As Decimal
-    Dim uxa As Decimal, uxc As Decimal, uxd As Decimal, uxe As Decimal, uxf As Decimal, uxg As Decimal, uxh As Decimal, uxi As Decimal, uxj As Decimal, uxk As Decimal, uxl As Decimal, uxm As Decimal, uxn As Decimal, uxo As Decimal
-    Dim uxr As Decimal, uxs As Decimal, uxt As Decimal, uxu As Decimal, uxv As Decimal, uxw As Decimal, uxx As Decimal, uxy As Decimal, uxz As Decimal, uya As Decimal, uyc As Decimal, uyd As Decimal, uye As Decimal, uyf As Decimal
-    Dim uyg As Decimal, uyh As Decimal, uyi As Decimal, uyj As Decimal, uyk As Decimal, uyl As Decimal, uym As Decimal, uyn As Decimal, uyo As Decimal
-    Dim uyr As Decimal, uys As Decimal, uyt As Decimal, uyu As Decimal, uyv As Decimal, uyw As Decimal, uyx As Decimal, uyy As Decimal, uyz As Decimal, uza As Decimal, uzc As Decimal, uzd As Decimal, uze As Decimal, uzf As Decimal
-    Dim uzg As Decimal, uzh As Decimal, uzi As Decimal, uzj As Decimal
+    Dim uwf As Boolean, m구분1금액 As Decimal, m구분2금액 As Decimal, m구분3양수금액 As Decimal, m구분3음수금액 As Decimal, m구분4금액 As Decimal, m구분5금액 As Decimal, m구분6금액 As Decimal, m구분9금액 As Decimal, m구분16_20금액 As Decimal, m구분11_12감소금액 As Decimal, m구분11_12증가금액 As Decimal, m구분7_8금액 As Decimal, m구분17금액 As Decimal, m구분18금액 As Decimal
+    Dim m구분19금액 As Decimal, m구분22양수금액 As Decimal, m구분22음수금액 As Decimal, m구분23금액 As Decimal, m구분26금액 As Decimal, m구분28금액 As Decimal, m구분29금액 As Decimal, m구분30금액 As Decimal, m구분31금액 As Decimal, m구분1건수 As Decimal, m구분2건수 As Decimal, m구분3양수건수 As Decimal, m구분3음수건수 As Decimal, m구분4건수 As Decimal
+    Dim m구분5건수 As Decimal, m구분6건수 As Decimal, m구분9건수 As Decimal, m구분16_20건수 As Decimal, m구분11_12감소건수 As Decimal, m구분11_12증가건수 As Decimal, m구분7_8건수 As Decimal, m구분17건수 As Decimal, m구분18건수 As Decimal, m구분19건수 As Decimal, m구분22양수건수 As Decimal, m구분22음수건수 As Decimal, m구분23건수 As Decimal, m구분26건수 As Decimal
+    Dim m구분28건수 As Decimal, m구분29건수 As Decimal, m구분30건수 As Decimal, m구분31건수 As Decimal, m구분1수량 As Decimal, m구분2수량 As Decimal, m구분3양수수량 As Decimal, m구분3음수수량 As Decimal, m구분4수량 As Decimal
+    Dim m구분5수량 As Decimal, m구분6수량 As Decimal, m구분9수량 As Decimal, m구분16_20수량 As Decimal, m구분11_12감소수량 As Decimal, m구분11_12증가수량 As Decimal, m구분7_8수량 As Decimal, m구분17수량 As Decimal, m구분18수량 As Decimal, m구분19수량 As Decimal, m구분22양수수량 As Decimal, m구분22음수수량 As Decimal, m구분23수량 As Decimal, m구분26수량 As Decimal
+    Dim m구분28수량 As Decimal, m구분29수량 As Decimal, m구분30수량 As Decimal, m구분31수량 As Decimal
 
     ''' <summary>
     ''' uzn holds the rows walked by F합계작성, and uzp supplies the column index for each named sheet
@@ -101,257 +101,257 @@ Partial Public Class GURMAN
                         If uor = 2 Then uqt = upr Else uqt = util.drLEFT(upr, 5)
                     End If
                     ' Each branch adds the record to its type's amount, count and uqa buckets,
-                    ' then moves m잔액 and urp or urq; type codes not listed only affect the date
+                    ' then moves m잔액 and m합계증가 or m합계감소; type codes not listed only affect the date
                     ' row.
                     If upv = 1 Then
-                        uwk = uwk + PANVAT(uqd, uqe)
-                        uxk = uxk + 1
-                        uyk = uyk + uqa
-                        ' Types 1 and 2 add the same PANVAT value to urp and urq, so they leave
+                        m구분1금액 = m구분1금액 + PANVAT(uqd, uqe)
+                        m구분1건수 = m구분1건수 + 1
+                        m구분1수량 = m구분1수량 + uqa
+                        ' Types 1 and 2 add the same PANVAT value to m합계증가 and m합계감소, so they leave
                         ' both the net total and m잔액 unchanged.
-                        urp = urp + PANVAT(uqd, uqe)
-                        urq = urq + PANVAT(uqd, uqe)
+                        m합계증가 = m합계증가 + PANVAT(uqd, uqe)
+                        m합계감소 = m합계감소 + PANVAT(uqd, uqe)
                     ElseIf upv = 2 Then
-                        uwl = uwl + PANVAT(uqd, uqe)
-                        uxl = uxl + 1
-                        uyl = uyl + uqa
-                        urp = urp + PANVAT(uqd, uqe)
-                        urq = urq + PANVAT(uqd, uqe)
+                        m구분2금액 = m구분2금액 + PANVAT(uqd, uqe)
+                        m구분2건수 = m구분2건수 + 1
+                        m구분2수량 = m구분2수량 + uqa
+                        m합계증가 = m합계증가 + PANVAT(uqd, uqe)
+                        m합계감소 = m합계감소 + PANVAT(uqd, uqe)
                     ElseIf upv = 3 Then
                         ' Type 3 splits by the sign of uqa, and negative quantities are stored as
-                        ' positive in uyn: uqa = -4 adds 4.
+                        ' positive in m구분3음수수량: uqa = -4 adds 4.
                         If uqa > 0 Then
-                            uwm = uwm + PANVAT(uqd, uqe)
-                            uxm = uxm + 1
-                            uym = uym + uqa
+                            m구분3양수금액 = m구분3양수금액 + PANVAT(uqd, uqe)
+                            m구분3양수건수 = m구분3양수건수 + 1
+                            m구분3양수수량 = m구분3양수수량 + uqa
                         Else
-                            uwn = uwn + PANVAT(uqd, uqe)
-                            uxn = uxn + 1
-                            uyn = uyn + util.ABS(uqa)
+                            m구분3음수금액 = m구분3음수금액 + PANVAT(uqd, uqe)
+                            m구분3음수건수 = m구분3음수건수 + 1
+                            m구분3음수수량 = m구분3음수수량 + util.ABS(uqa)
                         End If
                         m잔액 += uqd + uqe
-                        urp = urp + PANVAT(uqd, uqe)
+                        m합계증가 = m합계증가 + PANVAT(uqd, uqe)
                     ElseIf upv = 4 Then
-                        uwo = uwo + PANVAT(uqd, uqe)
-                        uxo = uxo + 1
-                        uyo = uyo + uqa
+                        m구분4금액 = m구분4금액 + PANVAT(uqd, uqe)
+                        m구분4건수 = m구분4건수 + 1
+                        m구분4수량 = m구분4수량 + uqa
                         m잔액 = m잔액 - (uqd + uqe)
-                        urq = urq + PANVAT(uqd, uqe)
+                        m합계감소 = m합계감소 + PANVAT(uqd, uqe)
                     ElseIf upv = 5 Then
                         ' Types 5 and 6 move m잔액 by uqd alone, while the side total gets uqd +
                         ' uqe.
-                        uwr = uwr + uqd + uqe
-                        uxr = uxr + 1
-                        uyr = uyr + uqa
+                        m구분5금액 = m구분5금액 + uqd + uqe
+                        m구분5건수 = m구분5건수 + 1
+                        m구분5수량 = m구분5수량 + uqa
                         m잔액 -= uqd
-                        urq += uqd + uqe
+                        m합계감소 += uqd + uqe
                     ElseIf upv = 6 Then
-                        uws = uws + uqd + uqe
-                        uxs = uxs + 1
-                        uys = uys + uqa
+                        m구분6금액 = m구분6금액 + uqd + uqe
+                        m구분6건수 = m구분6건수 + 1
+                        m구분6수량 = m구분6수량 + uqa
                         m잔액 += uqd
-                        urp = urp + uqd + uqe
+                        m합계증가 = m합계증가 + uqd + uqe
                     ElseIf upv = 7 Then
-                        uwx = uwx + uqd + uqe
-                        uxx = uxx + 1
-                        uyx = uyx + uqa
-                        urp = urp + uqd + uqe
-                        urq = urq + uqd + uqe
+                        m구분7_8금액 = m구분7_8금액 + uqd + uqe
+                        m구분7_8건수 = m구분7_8건수 + 1
+                        m구분7_8수량 = m구분7_8수량 + uqa
+                        m합계증가 = m합계증가 + uqd + uqe
+                        m합계감소 = m합계감소 + uqd + uqe
                     ElseIf upv = 8 Then
-                        ' Type 8 shares type 7's buckets uwx, uxx and uyx, but unlike type 7 it
-                        ' lowers m잔액 and adds only to urq.
-                        uwx = uwx + uqd + uqe
-                        uxx = uxx + 1
-                        uyx = uyx + uqa
+                        ' Type 8 shares type 7's buckets m구분7_8금액, m구분7_8건수 and m구분7_8수량, but unlike type 7 it
+                        ' lowers m잔액 and adds only to m합계감소.
+                        m구분7_8금액 = m구분7_8금액 + uqd + uqe
+                        m구분7_8건수 = m구분7_8건수 + 1
+                        m구분7_8수량 = m구분7_8수량 + uqa
                         m잔액 = m잔액 - (uqd + uqe)
-                        urq = urq + uqd + uqe
+                        m합계감소 = m합계감소 + uqd + uqe
                     ElseIf upv = 9 Then
-                        uwt = uwt + uqd + uqe
-                        uxt = uxt + 1
-                        uyt = uyt + uqa
-                        ' The side is chosen by the accumulated uwt after adding, not by this
-                        ' record's sign. If uwt was 100 and this record is -30, uwt becomes 70, so
-                        ' -30 goes into urp; m잔액 moves by the record either way.
-                        If uwt > 0 Then
+                        m구분9금액 = m구분9금액 + uqd + uqe
+                        m구분9건수 = m구분9건수 + 1
+                        m구분9수량 = m구분9수량 + uqa
+                        ' The side is chosen by the accumulated m구분9금액 after adding, not by this
+                        ' record's sign. If m구분9금액 was 100 and this record is -30, m구분9금액 becomes 70, so
+                        ' -30 goes into m합계증가; m잔액 moves by the record either way.
+                        If m구분9금액 > 0 Then
                             m잔액 += uqd + uqe
-                            urp = urp + uqd + uqe
+                            m합계증가 = m합계증가 + uqd + uqe
                         Else
                             m잔액 += uqd + uqe
-                            urq += (uqd + uqe) * -1
+                            m합계감소 += (uqd + uqe) * -1
                         End If
                     ElseIf upv = 11 Then
-                        ' When mCust is on both sides, the record lands in both buckets and in urq
-                        ' and urp but leaves m잔액 unchanged. When mCust is only upw it lowers m잔액,
+                        ' When mCust is on both sides, the record lands in both buckets and in m합계감소
+                        ' and m합계증가 but leaves m잔액 unchanged. When mCust is only upw it lowers m잔액,
                         ' when only upx it raises m잔액, and on neither side it still raises m잔액 by
                         ' uqd.
                         If mCust = upw And mCust = upx Then
-                            uwv += uqd + uqe
-                            uxv += 1
-                            uyv = uyv + uqa
-                            uww = uww + uqd
-                            uxw += 1
-                            uyw = uyw + uqa
-                            urq += uqd + uqe
-                            urp += uqd
+                            m구분11_12감소금액 += uqd + uqe
+                            m구분11_12감소건수 += 1
+                            m구분11_12감소수량 = m구분11_12감소수량 + uqa
+                            m구분11_12증가금액 = m구분11_12증가금액 + uqd
+                            m구분11_12증가건수 += 1
+                            m구분11_12증가수량 = m구분11_12증가수량 + uqa
+                            m합계감소 += uqd + uqe
+                            m합계증가 += uqd
                         ElseIf mCust = upw Then
-                            uwv += uqd + uqe
-                            uxv += 1
-                            uyv = uyv + uqa
+                            m구분11_12감소금액 += uqd + uqe
+                            m구분11_12감소건수 += 1
+                            m구분11_12감소수량 = m구분11_12감소수량 + uqa
                             m잔액 = m잔액 - (uqd + uqe)
-                            urq += uqd + uqe
+                            m합계감소 += uqd + uqe
                         ElseIf mCust = upx Then
-                            uww = uww + uqd
-                            uxw += 1
-                            uyw = uyw + uqa
+                            m구분11_12증가금액 = m구분11_12증가금액 + uqd
+                            m구분11_12증가건수 += 1
+                            m구분11_12증가수량 = m구분11_12증가수량 + uqa
                             m잔액 += uqd
-                            urp = urp + uqd
+                            m합계증가 = m합계증가 + uqd
                         Else
                             m잔액 += uqd
-                            urp = urp + uqd
+                            m합계증가 = m합계증가 + uqd
                         End If
                     ElseIf upv = 12 Then
                         ' Type 12 mirrors type 11 with the roles of upw and upx swapped.
                         If mCust = upw And mCust = upx Then
-                            uww = uww + uqd
-                            uxw += 1
-                            uyw = uyw + uqa
-                            uwv += uqd + uqe
-                            uxv += 1
-                            uyv = uyv + uqa
-                            urq += uqd + uqe
-                            urp += uqd
+                            m구분11_12증가금액 = m구분11_12증가금액 + uqd
+                            m구분11_12증가건수 += 1
+                            m구분11_12증가수량 = m구분11_12증가수량 + uqa
+                            m구분11_12감소금액 += uqd + uqe
+                            m구분11_12감소건수 += 1
+                            m구분11_12감소수량 = m구분11_12감소수량 + uqa
+                            m합계감소 += uqd + uqe
+                            m합계증가 += uqd
                         ElseIf mCust = upw Then
-                            uww = uww + uqd
-                            uxw += 1
-                            uyw = uyw + uqa
+                            m구분11_12증가금액 = m구분11_12증가금액 + uqd
+                            m구분11_12증가건수 += 1
+                            m구분11_12증가수량 = m구분11_12증가수량 + uqa
                             m잔액 += uqd
-                            urp = urp + uqd
+                            m합계증가 = m합계증가 + uqd
                         ElseIf mCust = upx Then
-                            uwv += uqd + uqe
-                            uxv += 1
-                            uyv = uyv + uqa
+                            m구분11_12감소금액 += uqd + uqe
+                            m구분11_12감소건수 += 1
+                            m구분11_12감소수량 = m구분11_12감소수량 + uqa
                             m잔액 = m잔액 - (uqd + uqe)
-                            urq += uqd + uqe
+                            m합계감소 += uqd + uqe
                         Else
                             m잔액 = m잔액 - (uqd + uqe)
-                            urq += uqd + uqe
+                            m합계감소 += uqd + uqe
                         End If
                     ElseIf upv = 16 Or upv = 20 Then
-                        uwu = uwu + uqd + uqe
-                        uxu = uxu + 1
-                        uyu = uyu + uqa
+                        m구분16_20금액 = m구분16_20금액 + uqd + uqe
+                        m구분16_20건수 = m구분16_20건수 + 1
+                        m구분16_20수량 = m구분16_20수량 + uqa
                         m잔액 = m잔액 - (uqd + uqe)
-                        urq += uqd + uqe
+                        m합계감소 += uqd + uqe
                     ElseIf upv = 17 Then
-                        uwy = uwy + uqd - uqe
-                        uxy = uxy + 1
-                        uyy = uyy + uqa
+                        m구분17금액 = m구분17금액 + uqd - uqe
+                        m구분17건수 = m구분17건수 + 1
+                        m구분17수량 = m구분17수량 + uqa
                         ' Types 17, 18 and 26 use uqd - uqe and touch the balance only when
                         ' svFJIJAN is 2; their buckets are filled regardless.
                         If svFJIJAN = 2 Then
                             m잔액 += uqd - uqe
-                            urp += uqd - uqe
+                            m합계증가 += uqd - uqe
                         End If
                     ElseIf upv = 18 Then
-                        uwz = uwz + uqd - uqe
-                        uxz = uxz + 1
-                        uyz = uyz + uqa
+                        m구분18금액 = m구분18금액 + uqd - uqe
+                        m구분18건수 = m구분18건수 + 1
+                        m구분18수량 = m구분18수량 + uqa
                         If svFJIJAN = 2 Then
                             m잔액 -= uqd - uqe
-                            urq += uqd - uqe
+                            m합계감소 += uqd - uqe
                         End If
                     ElseIf upv = 19 Then
-                        uxa = uxa + uqd - uqe
-                        uya = uya + 1
-                        uza = uza + uqa
+                        m구분19금액 = m구분19금액 + uqd - uqe
+                        m구분19건수 = m구분19건수 + 1
+                        m구분19수량 = m구분19수량 + uqa
                         ' Type 19 changes m잔액 only when mCust is upw and svFJIJAN is at most 1;
-                        ' for other customers it adds to urp and urq alike, leaving the net
+                        ' for other customers it adds to m합계증가 and m합계감소 alike, leaving the net
                         ' unchanged.
                         If mCust = upw Then
                             If svFJIJAN <= 1 Then
                                 m잔액 += uqd - uqe
-                                urp += uqd - uqe
+                                m합계증가 += uqd - uqe
                             End If
                         Else
-                            urp += uqd - uqe
-                            urq += uqd - uqe
+                            m합계증가 += uqd - uqe
+                            m합계감소 += uqd - uqe
                         End If
                     ElseIf upv = 22 Then
                         If uqa > 0 Then
-                            uxc = uxc + PANVAT(uqd, uqe)
-                            uyc = uyc + 1
-                            uzc = uzc + uqa
+                            m구분22양수금액 = m구분22양수금액 + PANVAT(uqd, uqe)
+                            m구분22양수건수 = m구분22양수건수 + 1
+                            m구분22양수수량 = m구분22양수수량 + uqa
                         Else
-                            uxd = uxd + PANVAT(uqd, uqe)
-                            uyd += 1
-                            uzd = uzd + util.ABS(uqa)
+                            m구분22음수금액 = m구분22음수금액 + PANVAT(uqd, uqe)
+                            m구분22음수건수 += 1
+                            m구분22음수수량 = m구분22음수수량 + util.ABS(uqa)
                         End If
                         ' Types 22 and 23 always fill their buckets but leave the balance alone
                         ' when mCust is upw.
                         If mCust <> upw Then
                             m잔액 += uqd + uqe
-                            urp = urp + PANVAT(uqd, uqe)
+                            m합계증가 = m합계증가 + PANVAT(uqd, uqe)
                         End If
                     ElseIf upv = 23 Then
-                        uxe = uxe + PANVAT(uqd, uqe)
-                        uye += 1
-                        uze = uze + uqa
+                        m구분23금액 = m구분23금액 + PANVAT(uqd, uqe)
+                        m구분23건수 += 1
+                        m구분23수량 = m구분23수량 + uqa
                         If mCust <> upw Then
                             m잔액 = m잔액 - (uqd + uqe)
-                            urq = urq + PANVAT(uqd, uqe)
+                            m합계감소 = m합계감소 + PANVAT(uqd, uqe)
                         End If
                     ElseIf upv = 26 Then
-                        uxf = uxf + uqd - uqe
-                        uyf += 1
-                        uzf = uzf + uqa
+                        m구분26금액 = m구분26금액 + uqd - uqe
+                        m구분26건수 += 1
+                        m구분26수량 = m구분26수량 + uqa
                         If svFJIJAN = 2 Then
                             ' The direction follows the sign of upx: a positive value raises the
                             ' balance, and zero or negative lowers it.
                             If upx > 0 Then
                                 m잔액 += uqd - uqe
-                                urp += uqd - uqe
+                                m합계증가 += uqd - uqe
                             Else
                                 m잔액 -= uqd - uqe
-                                urq += uqd - uqe
+                                m합계감소 += uqd - uqe
                             End If
                         End If
                     ElseIf upv = 28 Then
-                        uyg += 1
-                        uzg = uzg + uqa
+                        m구분28건수 += 1
+                        m구분28수량 = m구분28수량 + uqa
                         ' Types 28 and 31 are mirror images decided by whether mCust is upw. Their
-                        ' amount buckets uxg and uxj are signed and can go negative.
+                        ' amount buckets m구분28금액 and m구분31금액 are signed and can go negative.
                         If mCust = upw Then
-                            uxg += uqd
+                            m구분28금액 += uqd
                             m잔액 += uqd
-                            urp += uqd
+                            m합계증가 += uqd
                         Else
-                            uxg -= uqd
+                            m구분28금액 -= uqd
                             m잔액 -= uqd
-                            urq += uqd
+                            m합계감소 += uqd
                         End If
                     ElseIf upv = 29 Then
-                        uxh += uqd + uqe
-                        uyh += 1
-                        uzh = uzh + uqa
+                        m구분29금액 += uqd + uqe
+                        m구분29건수 += 1
+                        m구분29수량 = m구분29수량 + uqa
                         m잔액 += uqd + uqe
-                        urp += uqd + uqe
+                        m합계증가 += uqd + uqe
                     ElseIf upv = 30 Then
-                        uxi += uqd + uqe
-                        uyi += 1
-                        uzi = uzi + uqa
+                        m구분30금액 += uqd + uqe
+                        m구분30건수 += 1
+                        m구분30수량 = m구분30수량 + uqa
                         m잔액 -= uqd + uqe
-                        urq += uqd + uqe
+                        m합계감소 += uqd + uqe
                     ElseIf upv = 31 Then
-                        uyj += 1
-                        uzj = uzj + uqa
+                        m구분31건수 += 1
+                        m구분31수량 = m구분31수량 + uqa
                         If mCust = upw Then
-                            uxj = uxj - uqd
+                            m구분31금액 = m구분31금액 - uqd
                             m잔액 -= uqd
-                            urq += uqd
+                            m합계감소 += uqd
                         Else
-                            uxj += uqd
+                            m구분31금액 += uqd
                             m잔액 += uqd
-                            urp += uqd
+                            m합계증가 += uqd
                         End If
                     End If
                 End If
@@ -363,17 +363,17 @@ Partial Public Class GURMAN
             ' The LineBorder arguments draw a top line only, across every column of the totals
             ' row.
             .Cells(dr, 0, dr, .ColumnCount - 1).Border = New LineBorder(Color.Black, 1, False, True, False, False)
-            ' Net period total is urp - urq, while the Data6 and Data7 columns show each side less
-            ' urj and urk.
-            .Cells(dr, uzp.pos("Data1", True)).Text = "計" + util.TRG(urp - urq, xxPICGUM)
+            ' Net period total is m합계증가 - m합계감소, while the Data6 and Data7 columns show each side less
+            ' m이월증가 and m이월감소.
+            .Cells(dr, uzp.pos("Data1", True)).Text = "計" + util.TRG(m합계증가 - m합계감소, xxPICGUM)
             .Cells(dr, uzp.pos("Data2", True)).ColumnSpan = 4
-            .Cells(dr, uzp.pos("Data6", True)).Text = util.TRG(urp - urj, xxPICGUM)
-            .Cells(dr, uzp.pos("Data7", True)).Text = util.TRG(urq - urk, xxPICGUM)
+            .Cells(dr, uzp.pos("Data6", True)).Text = util.TRG(m합계증가 - m이월증가, xxPICGUM)
+            .Cells(dr, uzp.pos("Data7", True)).Text = util.TRG(m합계감소 - m이월감소, xxPICGUM)
             .RowCount += 1
             dr = .RowCount - 1
-            ' Receivable balance is the net total plus uro plus urh: urp 500, urq 200, uro 100 and
+            ' Receivable balance is the net total plus uro plus urh: m합계증가 500, m합계감소 200, uro 100 and
             ' urh 50 give 450. m총잔액 is appended only when the checkbox is ticked.
-            MyX = "売 掛 金 残 高　" + util.TRG(urp - urq + uro + urh, xxPICGUM)
+            MyX = "売 掛 金 残 高　" + util.TRG(m합계증가 - m합계감소 + uro + urh, xxPICGUM)
             If ck현재잔액표시.Checked = True Then
                 MyX += "   （ 現残高 " + util.TRG(m총잔액, xxPICGUM)
             End If
