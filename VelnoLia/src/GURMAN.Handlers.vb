@@ -49,7 +49,7 @@ Partial Public Class GURMAN
     ''' uzo holds labels in column 1 and formatted values in column 2, rows 1 to 9. uzr and uzs are
     ''' 1-based, so 0 means no choice has been made yet.
     ''' </summary>
-    Private uzn As DataTable : Private uzo(,) As String : Private uzr, uzs As Integer
+    Private m거래자료 As DataTable : Private uzo(,) As String : Private uzr, uzs As Integer
 
     ''' <summary>
     ''' The list is rebuilt only on OK, from checked dialog rows only: subitem 1 becomes the text
@@ -199,14 +199,14 @@ Partial Public Class GURMAN
         End Select
     End Sub
     ''' <summary>
-    ''' The row must exist in uzn. Columns read without NullToStr or NullToNum must hold values, or
+    ''' The row must exist in m거래자료. Columns read without NullToStr or NullToNum must hold values, or
     ''' the implicit conversions fail.
     ''' </summary>
     Public Sub F레코드읽기(ByVal nRecn As Integer)
-        Dim Q_VAT As Integer, WR As DataRow : WR = uzn.Rows(nRecn)
-        upz = WR.Item("1745682") : upr = WR.Item("1745700") : upy = WR.Item("1745714") : upv = WR.Item("1745724")
-        upw = WR.Item("1745736") : upx = WR.Item("1745748") : upu = WR.Item("1745764") : uqa = WR.Item("1745784")
-        uqb = WR.Item("1745792") : uqc = WR.Item("1745802") : uqd = WR.Item("1745816") : uqe = WR.Item("1745826")
+        Dim Q_VAT As Integer, WR As DataRow : WR = m거래자료.Rows(nRecn)
+        upz = WR.Item("1745682") : m거래일자 = WR.Item("1745700") : upy = WR.Item("1745714") : m전표구분 = WR.Item("1745724")
+        m전표거래처 = WR.Item("1745736") : m전표대체처 = WR.Item("1745748") : upu = WR.Item("1745764") : m전표수량 = WR.Item("1745784")
+        uqb = WR.Item("1745792") : uqc = WR.Item("1745802") : m전표금액 = WR.Item("1745816") : m전표부가세 = WR.Item("1745826")
         ups = WR.Item("1745836") : upt = NullToStr(WR.Item("1745848")) : upe = WR.Item("1745862") : upf = WR.Item("1745878")
         upd = WR.Item("1745896") : upg = WR.Item("1745912") : uou = WR.Item("1745928") : uov = WR.Item("1745940")
         uow = WR.Item("1745950") : upi = WR.Item("1745964") : uox = WR.Item("1745974") : uoy = NullToStr(WR.Item("1745988"))
@@ -219,12 +219,12 @@ Partial Public Class GURMAN
         ' The six derived fields are cleared when F특수업종(17) is false, so values from an earlier
         ' record are never carried over.
         If F특수업종(17) Then
-            upl = F철강통합_변환(uov, uow, uoy, "1746102", uqa, uqc, uqd, upt)
-            upm = F철강통합_변환(uov, uow, uoy, "1746118", uqa, uqc, uqd, upt)
-            upn = F철강통합_변환(uov, uow, uoy, "1746134", uqa, uqc, uqd, upt)
-            upo = F철강통합_변환(uov, uow, uoy, "1746152", uqa, uqc, uqd, upt)
-            upp = F철강통합_변환(uov, uow, uoy, "1746168", uqa, uqc, uqd, upt)
-            upq = F철강통합_변환(uov, uow, uoy, "1746184", uqa, uqc, uqd, upt)
+            upl = F철강통합_변환(uov, uow, uoy, "1746102", m전표수량, uqc, m전표금액, upt)
+            upm = F철강통합_변환(uov, uow, uoy, "1746118", m전표수량, uqc, m전표금액, upt)
+            upn = F철강통합_변환(uov, uow, uoy, "1746134", m전표수량, uqc, m전표금액, upt)
+            upo = F철강통합_변환(uov, uow, uoy, "1746152", m전표수량, uqc, m전표금액, upt)
+            upp = F철강통합_변환(uov, uow, uoy, "1746168", m전표수량, uqc, m전표금액, upt)
+            upq = F철강통합_변환(uov, uow, uoy, "1746184", m전표수량, uqc, m전표금액, upt)
         Else : upl = "" : upm = "" : upn = "" : upo = "" : upp = "" : upq = ""
         End If : WR = Nothing
     End Sub

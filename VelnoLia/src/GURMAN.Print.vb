@@ -46,12 +46,12 @@ Partial Public Class GURMAN
             F실행상태설정(False)
             uoh = False
             If is모달폼 = True Then
-                uzp.MinimizeBox = False
-                uzp.ShowDialog()
+                m출력폼.MinimizeBox = False
+                m출력폼.ShowDialog()
             Else
                 ' The window becomes an MDI child only when the 창초기화 setting is 0.
-                If util.cfg숫자("창초기화", util.Require, "") = 0 Then uzp.MdiParent = config.n메인폼
-                uzp.Show()
+                If util.cfg숫자("창초기화", util.Require, "") = 0 Then m출력폼.MdiParent = config.n메인폼
+                m출력폼.Show()
             End If
         End If
     End Sub
@@ -128,10 +128,10 @@ Partial Public Class GURMAN
         Cursor = Cursors.WaitCursor
         F실행상태설정(True)
 
-        uzp = New frmPRINT
+        m출력폼 = New frmPRINT
 
         ' The print window is registered in config.al독립폼 before the worker starts.
-        config.al독립폼.Add(New Object() {uzp, ""})
+        config.al독립폼.Add(New Object() {m출력폼, ""})
         m인쇄스레드 = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf F인쇄작업))
         m인쇄스레드.Start()
     End Sub

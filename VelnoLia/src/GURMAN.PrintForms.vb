@@ -1,11 +1,11 @@
 Partial Public Class GURMAN
 
     ''' <summary>
-    ''' The print worker that bt인쇄 starts: the partners' sheets are built in uzp (복수거래처출력), and
-    ''' Timer1 shows uzp once every sheet is filled.
+    ''' The print worker that bt인쇄 starts: the partners' sheets are built in m출력폼 (복수거래처출력), and
+    ''' Timer1 shows m출력폼 once every sheet is filled.
     ''' </summary>
     Private Sub F인쇄작업()
-        fpPRINT = uzp
+        fpPRINT = m출력폼
         bl_복수거래처Flag = False
         복수거래처출력()
         uoh = bl_복수거래처Flag
@@ -16,7 +16,7 @@ Partial Public Class GURMAN
     ''' </summary>
     Private Function PRT(ByVal N As Integer, ByVal 거래처코드 As Integer) As Boolean
         If N < 0 OrElse N >= xa거래일.Count Then Return False
-        uzn = CType(xa거래일(N), DataTable)
+        m거래자료 = CType(xa거래일(N), DataTable)
         F원장작성(fpPRINT3.fpS)
         Return True
     End Function
