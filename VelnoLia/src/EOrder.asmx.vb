@@ -42,9 +42,9 @@ Partial Public Class WS_EOrder
                     rCOMPNO = util.NullToStr(rdr("USER11"))
                     rCOMPTEL = util.NullToStr(rdr("USER10"))
 
-                    asii.svCOMPANY = rCOMPANY
-                    asii.svCOMPNO = rCOMPNO
-                    asii.svCOMPTEL = rCOMPTEL
+                    mDrWeb.svCOMPANY = rCOMPANY
+                    mDrWeb.svCOMPNO = rCOMPNO
+                    mDrWeb.svCOMPTEL = rCOMPTEL
                 Else
                     Return "해당 사용자는 전자주문 이용자가 아닙니다."
                 End If
@@ -59,21 +59,21 @@ Partial Public Class WS_EOrder
 
             KeyConn = "Provider=SQLOLEDB.1;Persist Security Info=True;Initial Catalog=" & DBNAME & ";User ID=" & UserId & ";Password=" & PW & ";Data Source=" & FEncry.F디코드(enDBID)
         Catch ex As Exception
-            WS_Util1.DB에러리포트(asii, "ConnOpen() Emsg=" & ex.Message)
+            WS_Util1.DB에러리포트(mDrWeb, "ConnOpen() Emsg=" & ex.Message)
             Return "ConnOpen() Emsg=" & ex.Message
         Finally
             SMARTConn.Close()
         End Try
 
-        asii.ConnStr = KeyConn
-        asii.xID = FKEY
-        asii.xPASSWORD = LastMSG
+        mDrWeb.ConnStr = KeyConn
+        mDrWeb.xID = FKEY
+        mDrWeb.xPASSWORD = LastMSG
 
-        asii.ini = New Dr_ini_Web()
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ini = New Dr_ini_Web()
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
-        ERRMSG = asii.ini.F공통처리초기화읽기(asii)
+        ERRMSG = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
         If ERRMSG <> "" Then Return ERRMSG
 
         Dim HostConn As New OleDb.OleDbConnection(config.HostConnStr)
@@ -109,7 +109,7 @@ Partial Public Class WS_EOrder
             da.Update(dt)
 
         Catch ex As Exception
-            WS_Util1.DB에러리포트(asii, "request_ASP() OleDbDataAdapter Err=" & ex.Message)
+            WS_Util1.DB에러리포트(mDrWeb, "request_ASP() OleDbDataAdapter Err=" & ex.Message)
             Return "request_ASP() OleDbDataAdapter Err=" & ex.Message
         Finally
             HostConn.Close()
@@ -118,11 +118,11 @@ Partial Public Class WS_EOrder
         '--안드로이드 전송---------------------------
         Try
             Dim title As String = "신규 회원"
-            util.F메신저처리(asii, "@" & UID & "/" & rCOMPANY & "/" & rCOMPNO & "/" & rCOMPTEL & "/" & asii.xID & "/" & DRCODE, asii.xID, "E-ORDER", title, "", util.STRT(DRCODE, UID, ""))
+            util.F메신저처리(mDrWeb, "@" & UID & "/" & rCOMPANY & "/" & rCOMPNO & "/" & rCOMPTEL & "/" & mDrWeb.xID & "/" & DRCODE, mDrWeb.xID, "E-ORDER", title, "", util.STRT(DRCODE, UID, ""))
 
 
         Catch ex As Exception
-            WS_Util1.DB에러리포트(asii, "IOS PUSH-연동 request_ASP() Emsg=" & ex.Message)
+            WS_Util1.DB에러리포트(mDrWeb, "IOS PUSH-연동 request_ASP() Emsg=" & ex.Message)
         End Try
 
         Return ""
@@ -223,27 +223,27 @@ Partial Public Class WS_EOrder
 
         ConnStr = UserKeyConStr(cUserKey, KeyConn, xID, xPASSWORD)
 
-        asii.ConnStr = ConnStr
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
+        mDrWeb.ConnStr = ConnStr
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
 
-        asii.ini = New Dr_ini_Web()
+        mDrWeb.ini = New Dr_ini_Web()
 
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
-        Dim FCONN As OleDb.OleDbConnection = asii.Conn
+        Dim FCONN As OleDb.OleDbConnection = mDrWeb.Conn
 
-        asii.GEJONG_READ(FCONN)
+        mDrWeb.GEJONG_READ(FCONN)
 
-        ERRMSG = asii.ini.F공통처리초기화읽기(asii)
+        ERRMSG = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
         If ERRMSG <> "" Then
             Dim rDD(0) As String
             rDD(0) = ERRMSG
             Return rDD
         End If
 
-        asii.LoadCfg(False)
+        mDrWeb.LoadCfg(False)
 
         '-------------------------------------------------------------------
         '전역 기종을 이용하여 해당 환자의 기종별 환자에 대하여 검색하여 자료를 읽어들인다.
@@ -251,9 +251,9 @@ Partial Public Class WS_EOrder
         Dim 검색용배열(-1) As String
 
         Dim I As Integer
-        For I = 1 To asii.BIARR.Length - 1
-            If util.prtSUBS(asii.BIARR(I), 5, 16).Trim() <> "" Then
-                util.arrStrADD(검색용배열, util.ASPACE(util.SUBS(asii.BIARR(I), 5, 10000000), 16) & 중결합자 & util.SUBS(asii.BIARR(I), 1, 3))
+        For I = 1 To mDrWeb.BIARR.Length - 1
+            If util.prtSUBS(mDrWeb.BIARR(I), 5, 16).Trim() <> "" Then
+                util.arrStrADD(검색용배열, util.ASPACE(util.SUBS(mDrWeb.BIARR(I), 5, 10000000), 16) & 중결합자 & util.SUBS(mDrWeb.BIARR(I), 1, 3))
             End If
         Next
         Array.Sort(검색용배열)

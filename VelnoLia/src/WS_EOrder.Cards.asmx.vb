@@ -94,17 +94,17 @@ Partial Public Class WS_EOrder
         If util.drLEFT(Key, 5) = "ERROR" Then
             Return dt
         Else
-            asii.ConnStr = Key : asii.xID = cUserID : asii.xPASSWORD = cPassWord
-            asii.ini = New Dr_ini_Web : asii.Conn = New OleDbConnection(asii.ConnStr) : asii.Conn.Open() : cLog = asii.ini.F공통처리초기화읽기(asii)
+            mDrWeb.ConnStr = Key : mDrWeb.xID = cUserID : mDrWeb.xPASSWORD = cPassWord
+            mDrWeb.ini = New Dr_ini_Web : mDrWeb.Conn = New OleDbConnection(mDrWeb.ConnStr) : mDrWeb.Conn.Open() : cLog = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
             If cLog <> "" Then
                 NewRow = dt.NewRow : NewRow("컬럼1") = "" : NewRow("컬럼2") = "ERROR" : NewRow("컬럼3") = "" : NewRow("컬럼4") = ""
                 NewRow("컬럼5") = "" : NewRow("컬럼6") = "" : NewRow("컬럼7") = "" : NewRow("컬럼8") = "" : NewRow("컬럼9") = "" : NewRow("컬럼10") = ""
                 NewRow("컬럼11") = "" : NewRow("컬럼12") = "" : NewRow("컬럼13") = "" : NewRow("컬럼14") = "" : NewRow("컬럼15") = "" : dt.Rows.Add(NewRow)
-                asii.Conn.Close()
+                mDrWeb.Conn.Close()
                 Return dt
             End If
         End If
-        asii.LoadCfg(False)
+        mDrWeb.LoadCfg(False)
 
         Dim iCnt As Integer : Dim aWork() As String : Dim nNum As Integer
         aWork = util.drSPLIT(WORK, "•", 20, 1000) : WORK = aWork(0) : iCnt = CInt(util.drVAL(aWork(1), True))
@@ -114,22 +114,22 @@ Partial Public Class WS_EOrder
             Case "출하처리" : nNum = enu그라애_New.출하처리
         End Select
 
-        If asii.ChkPass("그라애Read", nNum, "") Then
+        If mDrWeb.ChkPass("그라애Read", nNum, "") Then
 
         Else
             NewRow = dt.NewRow : NewRow("컬럼1") = "" : NewRow("컬럼2") = "담당자코드 : " & CStr(nNum)
             NewRow("컬럼3") = "" : NewRow("컬럼4") = "" : NewRow("컬럼5") = "" : NewRow("컬럼6") = "" : NewRow("컬럼7") = "" : NewRow("컬럼8") = "" : NewRow("컬럼9") = ""
             NewRow("컬럼10") = "" : NewRow("컬럼11") = "" : NewRow("컬럼12") = "" : NewRow("컬럼13") = "" : NewRow("컬럼14") = "" : NewRow("컬럼15") = "" : dt.Rows.Add(NewRow)
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
             Return dt
         End If
 
-        Dim BR As Dr_Web = asii
+        Dim BR As Dr_Web = mDrWeb
         A = ItemUT.F검색문자열(BR, WORK, SEEK_MAIN, "", iCnt)
-        A.TableName = "SearchList" : asii.Conn.Close()
+        A.TableName = "SearchList" : mDrWeb.Conn.Close()
 
-        For asig = 0 To A.Rows.Count - 1
-            Dim r1 As DataRow = A.Rows.Item(asig)
+        For m행번호 = 0 To A.Rows.Count - 1
+            Dim r1 As DataRow = A.Rows.Item(m행번호)
             NewRow = dt.NewRow
             NewRow("컬럼1") = util.NullToStr(r1("컬럼1"))
             NewRow("컬럼2") = util.NullToStr(r1("컬럼2"))

@@ -28,13 +28,13 @@ Partial Public Class WS_EOrder
         column = New DataColumn() : column.DataType = System.Type.GetType("System.Int16") : column.ColumnName = "nAlertIndex" : dt.Columns.Add(column)
 
         cConn = Me.UserKeyConStr(cUserKey, ComErr, cZID, cZPASSWORD)
-        Me.asii.ConnStr = cConn : Me.asii.xID = cZID : Me.asii.xPASSWORD = cZPASSWORD
-        Me.asii.ini = New Dr_ini_Web()
+        Me.mDrWeb.ConnStr = cConn : Me.mDrWeb.xID = cZID : Me.mDrWeb.xPASSWORD = cZPASSWORD
+        Me.mDrWeb.ini = New Dr_ini_Web()
         ' The connection must be open before F공통처리초기화읽기 runs, because that call receives the
-        ' whole asii object.
-        Me.asii.Conn = New OleDbConnection(Me.asii.ConnStr)
-        Me.asii.Conn.Open()
-        cok = Me.asii.ini.F공통처리초기화읽기(asii)
+        ' whole mDrWeb object.
+        Me.mDrWeb.Conn = New OleDbConnection(Me.mDrWeb.ConnStr)
+        Me.mDrWeb.Conn.Open()
+        cok = Me.mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
         ' A non-empty result from F공통처리초기화읽기 means initialisation failed. The caller then gets
         ' a single DB_CONNECT_ERROR row carrying that text, and no other checks run.
         If cok <> "" Then
@@ -43,13 +43,13 @@ Partial Public Class WS_EOrder
             dRow("자료") = cok
             dRow("nAlertIndex") = 0
             dt.Rows.Add(dRow)
-            Me.asii.Conn.Close()
+            Me.mDrWeb.Conn.Close()
             Return dt
         End If
-        Me.asii.LoadCfg(False)
+        Me.mDrWeb.LoadCfg(False)
         ' The connection is closed after the configuration loads. Later adapter.Fill calls
-        ' open and close asii.Conn themselves when it is closed.
-        Me.asii.Conn.Close()
+        ' open and close mDrWeb.Conn themselves when it is closed.
+        Me.mDrWeb.Conn.Close()
 
         ' DB_CONNECT_ACCEPT is always the first row whenever initialisation succeeded.
         Dim drRow As DataRow = dt.NewRow()
@@ -58,29 +58,29 @@ Partial Public Class WS_EOrder
         drRow("nAlertIndex") = 0
         dt.Rows.Add(drRow)
 
-        Dim 지점고정 As New C지점고정(asii)
-        Dim i지점고정 As Integer = 지점고정.F지점고정거래처코드(asii.x지점고정)
+        Dim 지점고정 As New C지점고정(mDrWeb)
+        Dim i지점고정 As Integer = 지점고정.F지점고정거래처코드(mDrWeb.x지점고정)
 
         ' Or is not short-circuited in VB, so all four conditions are evaluated. If any holds,
         ' the branch rows are skipped and the password and notice checks run next.
-        If asii.svFJIJOM = 0 Or asii.svFJIJOM = 2 Or asii.OUTARR2.Length = 0 Or asii.x지점고정 = -1 Then
+        If mDrWeb.svFJIJOM = 0 Or mDrWeb.svFJIJOM = 2 Or mDrWeb.OUTARR2.Length = 0 Or mDrWeb.x지점고정 = -1 Then
             GoTo NoIJUM '단일점포, 통합점포
         End If
 
         ' A positive code from F지점고정거래처코드 means one fixed branch. That branch is reported as a
         ' single SUNDONG_JUNPO row with its name looked up by that code.
-        If 지점고정.F지점고정거래처코드(asii.x지점고정) > 0 Then
+        If 지점고정.F지점고정거래처코드(mDrWeb.x지점고정) > 0 Then
             drRow = dt.NewRow()
             drRow("cAlertMsg") = "SUNDONG_JUNPO"
-            drRow("자료") = DBUtil.GuraeReadFast(asii.Conn, "거래처코드", i지점고정, False, False) ' 지점고정
-            drRow("nAlertIndex") = 지점고정.F지점고정거래처코드(asii.x지점고정)
+            drRow("자료") = DBUtil.GuraeReadFast(mDrWeb.Conn, "거래처코드", i지점고정, False, False) ' 지점고정
+            drRow("nAlertIndex") = 지점고정.F지점고정거래처코드(mDrWeb.x지점고정)
             dt.Rows.Add(drRow)
         Else '점포선택메뉴에서 변경
             ' Only entries from index 1 onward are queried, so element 0 never yields a row.
             ' For example, an OUTARR2 of length 3 queries entries 1 and 2.
-            For ii As Integer = 1 To asii.OUTARR2.Length - 1
-                mssql = "SELECT 거래처코드, 거래처명 FROM 거래처 WHERE 거래처코드= " & asii.OUTARR2(ii)
-                adapter = New OleDbDataAdapter(mssql, asii.Conn)
+            For ii As Integer = 1 To mDrWeb.OUTARR2.Length - 1
+                mssql = "SELECT 거래처코드, 거래처명 FROM 거래처 WHERE 거래처코드= " & mDrWeb.OUTARR2(ii)
+                adapter = New OleDbDataAdapter(mssql, mDrWeb.Conn)
                 Dim tbl As New DataTable()
                 adapter.Fill(tbl)
                 ' A code that has no 거래처 row is skipped silently rather than reported.
@@ -88,7 +88,7 @@ Partial Public Class WS_EOrder
                     drRow = dt.NewRow()
                     drRow("cAlertMsg") = "SELECTED_JUNPO"
                     drRow("자료") = tbl.Rows(0)("거래처명")
-                    drRow("nAlertIndex") = asii.OUTARR2(ii)
+                    drRow("nAlertIndex") = mDrWeb.OUTARR2(ii)
                     dt.Rows.Add(drRow)
                 End If
             Next
@@ -98,9 +98,9 @@ NoIJUM:
         ' The change-log check runs only when ChkPass returns False. It counts rows with
         ' classification 77 dated today or later in the current year's table, whose name comes
         ' from util.cYY.
-        If Not asii.ChkPass("주문방법고정", 77, "") Then
+        If Not mDrWeb.ChkPass("주문방법고정", 77, "") Then
             mssql = "SELECT COUNT(*) FROM 자료변경_" & util.cYY(Today.Year) & " WHERE 변경분류코드=77" & " AND 변경일 >=" & util.DTOC(Today, False, 0)
-            adapter = New OleDbDataAdapter(mssql, asii.Conn)
+            adapter = New OleDbDataAdapter(mssql, mDrWeb.Conn)
             Dim 자료변경 As New DataTable() : adapter.Fill(자료변경)
             If 자료변경.Rows(0)(0) > 0 Then
                 drRow = dt.NewRow()
@@ -114,7 +114,7 @@ NoIJUM:
         ' The existence of a notice table is enough to raise the alert. Its name ends with the
         ' first two characters of DTOC applied to the date one year from now; no rows are
         ' read.
-        If DBUtil.BeTable(asii.Conn, "공지_원격_" & util.drLEFT(util.DTOC(Now.AddYears(1), False, 0), 2)) Then
+        If DBUtil.BeTable(mDrWeb.Conn, "공지_원격_" & util.drLEFT(util.DTOC(Now.AddYears(1), False, 0), 2)) Then
             drRow = dt.NewRow()
             drRow("cAlertMsg") = "공지 체크"
             drRow("자료") = ""
@@ -123,26 +123,26 @@ NoIJUM:
         End If
 
         'SAJANJANGYONGFOOD
-        If asii.x사원고정 > 0 Then
+        If mDrWeb.x사원고정 > 0 Then
             ' When x사원고정 is positive, the row carries that entry's name and department joined
             ' by a space. The method then returns at once, so distribution centres are never
             ' added in this case.
             drRow = dt.NewRow()
             drRow("cAlertMsg") = "SAJANJANGYONGFOOD"
-            drRow("자료") = DBUtil.SaReadFast(asii.Conn, "거래처명", asii.x사원고정, True) & " " & DBUtil.SaReadFast(asii.Conn, "부서명", asii.x사원고정, True)
-            drRow("nAlertIndex") = asii.x사원고정
+            drRow("자료") = DBUtil.SaReadFast(mDrWeb.Conn, "거래처명", mDrWeb.x사원고정, True) & " " & DBUtil.SaReadFast(mDrWeb.Conn, "부서명", mDrWeb.x사원고정, True)
+            drRow("nAlertIndex") = mDrWeb.x사원고정
             dt.Rows.Add(drRow)
             Return dt
         End If
 
         ' Distribution centres are listed only when cfgFJUNINP17 is 2 or more.
-        If asii.cfgFJUNINP17 <= 1 Then
+        If mDrWeb.cfgFJUNINP17 <= 1 Then
             Return dt
         End If
 
         mssql = "SELECT 거래처코드, 거래처명 FROM 거래처 WHERE 거래처구분명='" & "물류센터" & "'"
 
-        adapter = New OleDbDataAdapter(mssql, asii.Conn)
+        adapter = New OleDbDataAdapter(mssql, mDrWeb.Conn)
         Dim tblJuIpWareHouse As New DataTable()
         adapter.Fill(tblJuIpWareHouse)
         For ii As Integer = 0 To tblJuIpWareHouse.Rows.Count - 1
@@ -214,15 +214,15 @@ NoIJUM:
             Return tblVIP
         End If
 
-        asii.ConnStr = constr
-        asii.xID = cZID
-        asii.xPASSWORD = cZPASSWORD
-        asii.ini = New Dr_ini_Web()
-        asii.Conn = New OleDbConnection(asii.ConnStr)
-        asii.ParamConn = asii.Conn
-        asii.Conn.Open()
-        ComErr = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        mDrWeb.ConnStr = constr
+        mDrWeb.xID = cZID
+        mDrWeb.xPASSWORD = cZPASSWORD
+        mDrWeb.ini = New Dr_ini_Web()
+        mDrWeb.Conn = New OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.ParamConn = mDrWeb.Conn
+        mDrWeb.Conn.Open()
+        ComErr = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If ComErr <> "" Then
             Return tblVIP
         End If
@@ -236,7 +236,7 @@ NoIJUM:
                 & "FROM (SELECT * FROM 약품 WHERE 약품명 LIKE ?  OR 약품약명 LIKE ?) pharm " _
                 & " LEFT JOIN (SELECT 매입처코드 as ""최종매입처코드"",사업자등록번호,거래처명 AS ""문자매입처명"" FROM 거래처) company ON pharm.최종매입처코드 = company.최종매입처코드 "
         ' The search runs on a separate connection built from config.HostConnStr, not on
-        ' asii.Conn.
+        ' mDrWeb.Conn.
         adapter = New OleDbDataAdapter(mssql, New OleDbConnection(config.HostConnStr))
         ' OleDb binds parameters by position, not by name. The first placeholder (약품명) gets
         ' the P2-derived pattern, and the second (약품약명) gets the P1-derived pattern, each with

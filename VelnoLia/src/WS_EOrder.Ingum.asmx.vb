@@ -62,19 +62,19 @@ Partial Public Class WS_EOrder
         dtReturn.Columns.Add(dc)
 
         ' The connection string it returns, and the xID and xPass values after the call, are
-        ' copied into asii so that the ini check and LoadCfg work on this client's open
+        ' copied into mDrWeb so that the ini check and LoadCfg work on this client's open
         ' connection.
         cConnStr = UserKeyConStr(cUserKey, cSqlStr, xID, xPass)
-        asii.ConnStr = cConnStr
-        asii.xID = xID
-        asii.xPASSWORD = xPass
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ConnStr = cConnStr
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPass
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
         ' A non-empty buffer means the check failed: the message goes into the third column of a
         ' single ERROR row, and no configuration or code rows are produced.
-        cBuffer = asii.ini.F공통처리초기화읽기(asii)
+        cBuffer = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
         If cBuffer <> "" Then
             dr = dtReturn.NewRow()
             dr("요양기관명") = "ERROR"
@@ -83,13 +83,13 @@ Partial Public Class WS_EOrder
             dr("의료급여정보사용서") = ""
             dr("암등록통계사용서") = ""
             dtReturn.Rows.Add(dr)
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
             Return dtReturn
         End If
 
         ' Configuration is loaded only after the check has passed. The HOSPITAL row then marks the
         ' start of the code rows, which all carry "2" in the first column.
-        asii.LoadCfg(False)
+        mDrWeb.LoadCfg(False)
         dr = dtReturn.NewRow()
         dr("요양기관명") = "HOSPITAL"
         dr("인금") = 0
@@ -103,7 +103,7 @@ Partial Public Class WS_EOrder
         ' All IF_YN='Y' rows are read once, and the two loops below select from this same table in
         ' memory through DefaultView.RowFilter.
         cQuery = "SELECT BASEKIHO_CD_ORACLE,NAME,GUBUN,PRICE FROM BASEKIHO_CD_ORACLE WHERE IF_YN='Y' "
-        da = New OleDbDataAdapter(cQuery, asii.Conn)
+        da = New OleDbDataAdapter(cQuery, mDrWeb.Conn)
         dt = New DataTable()
         da.Fill(dt)
 
@@ -156,7 +156,7 @@ Partial Public Class WS_EOrder
         rbRBCode.Checked = True
         cBrID = util.StrIF(rbRBCode.Checked, "RBCODE", "RBCODES")
 
-        cmd = asii.Conn.CreateCommand()
+        cmd = mDrWeb.Conn.CreateCommand()
         ' The table name is concatenated into the SQL text, but it can only be one of the two
         ' literals chosen above.
         cmd.CommandText = "SELECT CODE,NAME FROM " + cBrID + " WHERE IF_YN='Y' AND NAME like '%암등록통계사용서%' "
@@ -207,7 +207,7 @@ Partial Public Class WS_EOrder
         lBrCode = False
         cBrID = util.StrIF(rbRBCode.Checked, "RBCODE", "RBCODES")
 
-        cmd = asii.Conn.CreateCommand()
+        cmd = mDrWeb.Conn.CreateCommand()
         cmd.CommandText = "SELECT CODE,NAME FROM " + cBrID + " WHERE IF_YN='Y' and NAME like '%만성질환자등록통계%'"
         rdata = cmd.ExecuteReader()
         If rdata.Read Then
@@ -243,7 +243,7 @@ Partial Public Class WS_EOrder
             dr("암등록통계사용서") = 0
             dtReturn.Rows.Add(dr)
         End If
-        asii.Conn.Close()
+        mDrWeb.Conn.Close()
         Return dtReturn
     End Function
 #End Region

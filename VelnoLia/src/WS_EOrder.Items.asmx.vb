@@ -184,15 +184,15 @@ Partial Public Class WS_EOrder
             Return dt1
         End If
 
-        asii.ConnStr = NewConnStr
-        asii.xID = ID
-        asii.xPASSWORD = PASSWORD
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New Data.OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ConnStr = NewConnStr
+        mDrWeb.xID = ID
+        mDrWeb.xPASSWORD = PASSWORD
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New Data.OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
         Try
-        ERRMSG = asii.ini.F공통처리초기화읽기(asii)
+        ERRMSG = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
         If ERRMSG <> "" Then
 
             row = dt1.NewRow
@@ -210,11 +210,11 @@ Partial Public Class WS_EOrder
             dt1.Rows.Add(row)
 
         Else
-            asii.LoadCfg(False)
+            mDrWeb.LoadCfg(False)
 
 
-            If Not asii.ChkPass("상품정보", 1, "") Or _
-                Not asii.ChkPass("상품정보확인", 2, "") Then
+            If Not mDrWeb.ChkPass("상품정보", 1, "") Or _
+                Not mDrWeb.ChkPass("상품정보확인", 2, "") Then
 
                 row = dt1.NewRow
                 row(0) = ""
@@ -230,7 +230,7 @@ Partial Public Class WS_EOrder
                 row(10) = 0
                 dt1.Rows.Add(row)
             Else
-                Dim rdt As DataTable = ItemUT.F품목검색문자열(asii, asii.cfgFITEMCODE _
+                Dim rdt As DataTable = ItemUT.F품목검색문자열(mDrWeb, mDrWeb.cfgFITEMCODE _
                                       , PARTCODE_index _
                                       , SEEK_MAIN.Trim() _
                                       , SEEK_SUB.Trim() _
@@ -252,12 +252,12 @@ Partial Public Class WS_EOrder
                     Case 0
                     Case 1, 2 '본사 및 매장전체
                         '매장재고
-                        For idx = 0 To asii.OUTARR2.Length - 1
-                            arr.Add(asii.OUTARR2(idx))
+                        For idx = 0 To mDrWeb.OUTARR2.Length - 1
+                            arr.Add(mDrWeb.OUTARR2(idx))
                         Next
                     Case Else
 
-                        index = asii.OUTARR2(bonJi_index - 2)
+                        index = mDrWeb.OUTARR2(bonJi_index - 2)
                         arr.Add(index)
                 End Select
 
@@ -274,7 +274,7 @@ Partial Public Class WS_EOrder
 
                     Dim dtA As New DataTable
 
-                    Dim C As New C본사재고(asii, dtA, rdt, "본사외장고재고합계")
+                    Dim C As New C본사재고(mDrWeb, dtA, rdt, "본사외장고재고합계")
                     Dim UKS1 As Integer
                     For i = 0 To rdt.Rows.Count - 1
                         Dim rdtA = rdt.Rows(i)
@@ -288,7 +288,7 @@ Partial Public Class WS_EOrder
                 End If
 
                 If bonJi_index >= 1 Then
-                    Dim C As New C매장재고(asii, rdt, arr, False)
+                    Dim C As New C매장재고(mDrWeb, rdt, arr, False)
 
 
                 End If
@@ -298,7 +298,7 @@ Partial Public Class WS_EOrder
                     row = dt1.NewRow
                     row(0) = util.NullToStr(rdt1("코드"))
                     row(1) = util.NullToStr(rdt1("품명"))
-                    If asii.cfgFWORK = 38 Then
+                    If mDrWeb.cfgFWORK = 38 Then
                         row(2) = util.NullToStr(rdt1("색구분코드")) & "," & util.NullToStr(rdt1("사이즈코드")) & ")"
                     Else
                         row(2) = util.NullToStr(rdt1("사이즈코드"))
@@ -322,7 +322,7 @@ Partial Public Class WS_EOrder
 
         End If
         Finally
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
         End Try
         Return dt1
     End Function

@@ -41,20 +41,20 @@ Partial Public Class WS_EOrder
             Return dt
         End If
 
-        ' asii must hold the connection string and credentials, and its connection must be open,
+        ' mDrWeb must hold the connection string and credentials, and its connection must be open,
         ' before F공통처리초기화읽기 is called with it.
-        asii.ConnStr = cConnStr
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.ParamConn = asii.Conn
-        asii.Conn.Open()
+        mDrWeb.ConnStr = cConnStr
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.ParamConn = mDrWeb.Conn
+        mDrWeb.Conn.Open()
 
         ' Any non-empty message means initialisation failed, and the caller gets the empty table
         ' with no error text.
-        MESSAGE = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        MESSAGE = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If MESSAGE <> "" Then
             Return dt
         End If
@@ -219,16 +219,16 @@ Partial Public Class WS_EOrder
             Return dt
         End If
 
-        asii.ConnStr = cConnStr
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.ParamConn = asii.Conn
-        asii.Conn.Open()
+        mDrWeb.ConnStr = cConnStr
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.ParamConn = mDrWeb.Conn
+        mDrWeb.Conn.Open()
 
-        MESSAGE = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        MESSAGE = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If MESSAGE <> "" Then
             Return dt
         End If
@@ -354,9 +354,9 @@ Partial Public Class WS_EOrder
         dc.ColumnName = "SABUN_NM"
         dtBBS.Columns.Add(dc)
 
-        ' The loop counter is the class field asig, not a local variable.
-        For asig = 0 To dt.Rows.Count - 1
-            dr = dt.Rows(asig)
+        ' The loop counter is the class field m행번호, not a local variable.
+        For m행번호 = 0 To dt.Rows.Count - 1
+            dr = dt.Rows(m행번호)
             Dim drNew As DataRow = dtBBS.NewRow
             drNew("GENDATE") = util.NullToStr(dr("Qnadate"))
             drNew("GENTIME") = util.NullToStr(dr("Qnatime"))
@@ -400,41 +400,41 @@ Partial Public Class WS_EOrder
             Return cConnStr
         End If
 
-        asii.ConnStr = cConnStr
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
-        asii.ini = New Dr_ini_Web
+        mDrWeb.ConnStr = cConnStr
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
+        mDrWeb.ini = New Dr_ini_Web
 
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
         ' Unlike the inquiry methods, this one returns a failed initialisation message to the
         ' caller, so the same string result carries either an error or data.
-        MESSAGE = asii.ini.F공통처리초기화읽기(asii)
+        MESSAGE = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
 
         If MESSAGE <> "" Then
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
             Return MESSAGE
         End If
 
         ' Configuration is loaded first, then the search size is forced to 200, which overrides
         ' whatever the loaded configuration held.
-        asii.LoadCfg(False)
-        asii.cfgEA_SEARCHM = 200
+        mDrWeb.LoadCfg(False)
+        mDrWeb.cfgEA_SEARCHM = 200
 
         Dim dt As DataTable
         Dim cMAXSEQ As String = ""
 
         ' Runs the search with the fixed "!" argument and the caller's text; the table it produces
         ' is renamed but never returned, and only cMAXSEQ as it stands after the call is used.
-        dt = ItemUT.F검색문자열(asii, "!", SEEK_MAIN, cMAXSEQ, 0)
+        dt = ItemUT.F검색문자열(mDrWeb, "!", SEEK_MAIN, cMAXSEQ, 0)
         dt.TableName = "M200R"
 
-        asii.Conn.Close()
+        mDrWeb.Conn.Close()
 
         ' Joins the configured cfgFGURCODE and cMAXSEQ with a semicolon; for example, "A" and "12"
         ' give "A;12", and an empty cMAXSEQ gives "A;".
-        Return asii.cfgFGURCODE & ";" & cMAXSEQ
+        Return mDrWeb.cfgFGURCODE & ";" & cMAXSEQ
 
     End Function
 #End Region

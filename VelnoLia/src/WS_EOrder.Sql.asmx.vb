@@ -42,17 +42,17 @@ Partial Public Class WS_EOrder
             Return dt
         End If
 
-        asii.ConnStr = strDateBaseDir
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
+        mDrWeb.ConnStr = strDateBaseDir
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
 
-        strMsg = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        strMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If strMsg <> "" Then
             Return dt
         End If
@@ -120,17 +120,17 @@ Partial Public Class WS_EOrder
             Return dt
         End If
 
-        asii.ConnStr = strDateBaseDir
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
+        mDrWeb.ConnStr = strDateBaseDir
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
 
-        strMsg = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        strMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If strMsg <> "" Then
             Return dt
         End If
@@ -195,17 +195,17 @@ Partial Public Class WS_EOrder
             Return dt
         End If
 
-        asii.ConnStr = strDateBaseDir
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
+        mDrWeb.ConnStr = strDateBaseDir
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
 
-        strMsg = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        strMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If strMsg <> "" Then
             Return dt
         End If
@@ -246,17 +246,17 @@ Partial Public Class WS_EOrder
             Return "권한이 없습니다.실패"
         End If
 
-        asii.ConnStr = strDateBaseDir
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
+        mDrWeb.ConnStr = strDateBaseDir
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
 
-        strMsg = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        strMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If strMsg <> "" Then
             Return strMsg
         End If
@@ -315,17 +315,17 @@ Partial Public Class WS_EOrder
             Return "권한이 없습니다.실패"
         End If
 
-        asii.ConnStr = strDateBaseDir
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
+        mDrWeb.ConnStr = strDateBaseDir
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
 
-        strMsg = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        strMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If strMsg <> "" Then
             Return strMsg
         End If
@@ -450,17 +450,17 @@ Partial Public Class WS_EOrder
             Return "권한이 없습니다.실패"
         End If
 
-        asii.ConnStr = strDateBaseDir
-        asii.xID = xID
-        asii.xPASSWORD = xPASSWORD
+        mDrWeb.ConnStr = strDateBaseDir
+        mDrWeb.xID = xID
+        mDrWeb.xPASSWORD = xPASSWORD
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
 
 
-        strMsg = asii.ini.F공통처리초기화읽기(asii)
-        asii.Conn.Close()
+        strMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        mDrWeb.Conn.Close()
         If strMsg <> "" Then
             Return strMsg
         End If

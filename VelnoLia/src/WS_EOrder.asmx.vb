@@ -15,9 +15,9 @@ Partial Public Class WS_EOrder
     ''' <summary>
     ''' Not used by any of the methods below.
     ''' </summary>
-    Private asig As Integer
+    Private m행번호 As Integer
     Private asih As Cfps
-    Private asii As New Dr_Web
+    Private mDrWeb As New Dr_Web
     Private Const errLEAD As String = "ERROR"
     Private Const chrTAB As String = vbTab
 

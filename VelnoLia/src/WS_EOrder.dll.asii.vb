@@ -34,16 +34,16 @@ Partial Public Class WS_EOrder
         ServiceReturnValue = ws.UserKeyConStr(cUserKey, cUser, cSysName, cSysPASS)
         If drLEFT(ServiceReturnValue, 5) = "ERROR" Or Not cUser = "DBAGNT" Then Return "ERROR"
 
-        asii.ConnStr = ServiceReturnValue
-        asii.xID = cSysName
-        asii.xPASSWORD = cSysPASS
+        mDrWeb.ConnStr = ServiceReturnValue
+        mDrWeb.xID = cSysName
+        mDrWeb.xPASSWORD = cSysPASS
 
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
-        MSG = asii.ini.F공통처리초기화읽기(asii)
-        If Not MSG = "" Then asii.Conn.Close() : Return MSG
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
+        MSG = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
+        If Not MSG = "" Then mDrWeb.Conn.Close() : Return MSG
 
         Dim Key As String = "&P1=" & P1 + "&P2=" & P2 + "&P3=" & P3 + "&P4=" & P4 + "&P5=" & P5 + "&P6=" & P6 + "&P7=" & P7 + "&CUST=" & CUST
 
@@ -93,7 +93,7 @@ Partial Public Class WS_EOrder
                 da00.Update(dt00)
             End If
         Catch ex As Exception
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
             Return "ERROR" + ex.Message
 
         End Try
@@ -112,25 +112,25 @@ Partial Public Class WS_EOrder
         End If
 
         Try
-            dt사원 = dt사원읽기(asii.Conn, cSysName)
+            dt사원 = dt사원읽기(mDrWeb.Conn, cSysName)
             If dt사원.Rows.Count > 0 Then
-                asii.cfg영업고정코드 = dt사원.Rows(0).Item("NO")
+                mDrWeb.cfg영업고정코드 = dt사원.Rows(0).Item("NO")
             End If
         Catch ex As Exception
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
             Return "ERROR 사원찾기 " + Key + " 사원 찾기" + "<br>" + ex.Message
         End Try
 
         If GUBUN = True Then
             Try
-                청취코드 = F신규번호(asii, DTOC(Now, False, 0))
+                청취코드 = F신규번호(mDrWeb, DTOC(Now, False, 0))
             Catch ex As Exception
-                asii.Conn.Close()
+                mDrWeb.Conn.Close()
                 Return "ERROR 청취코드 " + Key + " 신규번호" + "<br>" + ex.Message
             End Try
 
 
-            Dim tCmd_청취 As OleDbCommand = asii.Conn.CreateCommand
+            Dim tCmd_청취 As OleDbCommand = mDrWeb.Conn.CreateCommand
             tCmd_청취.Parameters.Add("@NO", OleDbType.Integer)
             tCmd_청취.Parameters.Add("@MEMO", OleDbType.Integer)
             tCmd_청취.Parameters.Add("@일자", OleDbType.VarChar, 8)
@@ -158,7 +158,7 @@ Partial Public Class WS_EOrder
             tCmd_청취.Parameters("@CASH").Value = 1
             tCmd_청취.Parameters("@CARD").Value = 0
             tCmd_청취.Parameters("@VAT").Value = 0
-            tCmd_청취.Parameters("@영업").Value = asii.cfg영업고정코드
+            tCmd_청취.Parameters("@영업").Value = mDrWeb.cfg영업고정코드
             tCmd_청취.Parameters("@총무").Value = 0
             tCmd_청취.Parameters("@AMT2").Value = 0
             tCmd_청취.Parameters("@REMARK").Value = TimeStamp(cSysName)
@@ -172,11 +172,11 @@ Partial Public Class WS_EOrder
             Catch ex As Exception
                 Return "ERROR 청취입력" + cUPDATE + "<br>" + Key + "<br>" + ex.Message
             Finally
-                asii.Conn.Close()
+                mDrWeb.Conn.Close()
             End Try
         End If
 
-        asii.Conn.Close()
+        mDrWeb.Conn.Close()
         PermitVIP = "성공" + Key
     End Function
 
@@ -194,17 +194,17 @@ Partial Public Class WS_EOrder
         cstring = ws.UserKeyConStr(cUserKey, cUser, cSysName, cSysPASS)
         If drLEFT(cstring, 5) = "ERROR" Or Not cUser = "DBAGNT" Then Return "ERROR"
 
-        asii.ConnStr = cstring
-        asii.xID = cSysName
-        asii.xPASSWORD = cSysPASS
+        mDrWeb.ConnStr = cstring
+        mDrWeb.xID = cSysName
+        mDrWeb.xPASSWORD = cSysPASS
 
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
-        ErrMsg = asii.ini.F공통처리초기화읽기(asii)
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
+        ErrMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
 
-        asii.Conn.Close()
+        mDrWeb.Conn.Close()
         If Not ErrMsg = "" Then Return ErrMsg
 
 
@@ -237,27 +237,27 @@ Partial Public Class WS_EOrder
         cstring = ws.UserKeyConStr(cUserKey, cUser, cSysName, cSysPASS)
         If drLEFT(cstring, 5) = "ERROR" Then Return "ERROR"
 
-        asii.ConnStr = cstring
-        asii.xID = cSysName
-        asii.xPASSWORD = cSysPASS
+        mDrWeb.ConnStr = cstring
+        mDrWeb.xID = cSysName
+        mDrWeb.xPASSWORD = cSysPASS
 
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
-        asii.Conn.Open()
-        ErrMsg = asii.ini.F공통처리초기화읽기(asii)
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
+        mDrWeb.Conn.Open()
+        ErrMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
 
-        If Not ErrMsg = "" Then asii.Conn.Close() : Return ErrMsg
+        If Not ErrMsg = "" Then mDrWeb.Conn.Close() : Return ErrMsg
 
 
-        cmd = asii.Conn.CreateCommand()
+        cmd = mDrWeb.Conn.CreateCommand()
         cmd.CommandText = sql
         Try
             cmd.ExecuteNonQuery()
         Catch E As Exception
             Return "ERROR" + sql
         Finally
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
         End Try
 
         Return "Done:" + sql

@@ -45,25 +45,25 @@ Partial Public Class WS_EOrder
 
         ConnStr = UserKeyConStr(cUserKey, DbName, ID, PASSWORD)
 
-        asii.ConnStr = ConnStr
-        asii.xID = ID
-        asii.xPASSWORD = PASSWORD
+        mDrWeb.ConnStr = ConnStr
+        mDrWeb.xID = ID
+        mDrWeb.xPASSWORD = PASSWORD
 
-        asii.ini = New Dr_ini_Web
-        asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
+        mDrWeb.ini = New Dr_ini_Web
+        mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
 
-        asii.Conn.Open()
+        mDrWeb.Conn.Open()
 
-        cErrMsg = asii.ini.F공통처리초기화읽기(asii)
+        cErrMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
         If cErrMsg <> "" Then
             Dim drH As DataRow = dtResult.NewRow
             drH(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639806)) = cErrMsg
             dtResult.Rows.Add(drH)
-            asii.Conn.Close()
+            mDrWeb.Conn.Close()
             Return dtResult
         End If
 
-        asii.LoadCfg(False)
+        mDrWeb.LoadCfg(False)
 
         Dim cData As ArrayList = New ArrayList
         cData.Add(util.prtASPACE(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639818), nWidth, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639836)))
@@ -72,8 +72,8 @@ Partial Public Class WS_EOrder
         '// 전표테이블 설정
         ETCFn = New clsDbDrMagam
         With ETCFn
-            .oDr = asii '<== 필수적으로 원장정보 전달
-            .mSa = asii.x사원고정
+            .oDr = mDrWeb '<== 필수적으로 원장정보 전달
+            .mSa = mDrWeb.x사원고정
             If skData.Trim <> "" Then
                 .mDate = skData
                 cData.Add(util.prtASPACE(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639874) & util.YEAR4(skData) & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639880), nWidth, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639886)))
@@ -85,8 +85,8 @@ Partial Public Class WS_EOrder
             .전표테이블 = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639910) & util.drLEFT(.mDate, 2)
             cData.Add("")
 
-            If asii.x사원고정 > 0 Then
-                cData.Add(util.prtRSPACE(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639918) & DBUtil.SaReadFast(asii.Conn, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639928), asii.x사원고정, True), nWidth))
+            If mDrWeb.x사원고정 > 0 Then
+                cData.Add(util.prtRSPACE(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639918) & DBUtil.SaReadFast(mDrWeb.Conn, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639928), mDrWeb.x사원고정, True), nWidth))
             Else
                 cData.Add(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3639940))
             End If
@@ -154,7 +154,7 @@ Partial Public Class WS_EOrder
 
         End With
 
-        asii.Conn.Close()
+        mDrWeb.Conn.Close()
         Return dtResult
 
     End Function
@@ -201,15 +201,15 @@ Partial Public Class WS_EOrder
 
             ConnStr = UserKeyConStr(cUserKey, DbName, ID, PASSWORD)
 
-            asii.ConnStr = ConnStr
-            asii.xID = ID
-            asii.xPASSWORD = PASSWORD
+            mDrWeb.ConnStr = ConnStr
+            mDrWeb.xID = ID
+            mDrWeb.xPASSWORD = PASSWORD
 
-            asii.ini = New Dr_ini_Web
-            asii.Conn = New OleDb.OleDbConnection(asii.ConnStr)
+            mDrWeb.ini = New Dr_ini_Web
+            mDrWeb.Conn = New OleDb.OleDbConnection(mDrWeb.ConnStr)
 
-            asii.Conn.Open()
-            cErrMsg = asii.ini.F공통처리초기화읽기(asii)
+            mDrWeb.Conn.Open()
+            cErrMsg = mDrWeb.ini.F공통처리초기화읽기(mDrWeb)
 
             If cErrMsg <> "" Then
                 Dim drH As DataRow = dtResult.NewRow
@@ -217,11 +217,11 @@ Partial Public Class WS_EOrder
                 drH(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3640834)) = cErrMsg
                 drH(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3640846)) = 0
                 dtResult.Rows.Add(drH)
-                asii.Conn.Close()
+                mDrWeb.Conn.Close()
                 Return dtResult
             End If
 
-            asii.LoadCfg(False)
+            mDrWeb.LoadCfg(False)
 
             dr = dtResult.NewRow
             dr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3640858)) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3640870)
@@ -233,7 +233,7 @@ Partial Public Class WS_EOrder
 
         Dim cQuery As String
 
-        If (asii.svFJIJOM = 0 Or asii.svFJIJOM = 2 Or asii.OUTARR2.Length = 0 Or asii.x지점고정 = -1) Then
+        If (mDrWeb.svFJIJOM = 0 Or mDrWeb.svFJIJOM = 2 Or mDrWeb.OUTARR2.Length = 0 Or mDrWeb.x지점고정 = -1) Then
 
         Else
             dr = dtResult.NewRow
@@ -248,10 +248,10 @@ Partial Public Class WS_EOrder
             dr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641018)) = -2
             dtResult.Rows.Add(dr)
 
-            For nIndex = 1 To asii.OUTARR2.Length - 1
-                cQuery = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641030) & CStr(asii.OUTARR2(nIndex))
+            For nIndex = 1 To mDrWeb.OUTARR2.Length - 1
+                cQuery = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641030) & CStr(mDrWeb.OUTARR2(nIndex))
                 Dim da As OleDb.OleDbDataAdapter
-                da = New OleDb.OleDbDataAdapter(cQuery, asii.Conn)
+                da = New OleDb.OleDbDataAdapter(cQuery, mDrWeb.Conn)
                 Dim dt As DataTable
                 dt = New DataTable
                 da.Fill(dt)
@@ -260,7 +260,7 @@ Partial Public Class WS_EOrder
                     dr = dtResult.NewRow
                     dr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641102)) = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641114)
                     dr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641126)) = dt.Rows(0).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641138))
-                    dr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641150)) = asii.OUTARR2(nIndex)
+                    dr(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641150)) = mDrWeb.OUTARR2(nIndex)
                     dtResult.Rows.Add(dr)
                 End If
 
@@ -270,7 +270,7 @@ Partial Public Class WS_EOrder
         cQuery = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(3641162)
 
         Dim daMember As OleDb.OleDbDataAdapter
-        daMember = New OleDb.OleDbDataAdapter(cQuery, asii.Conn)
+        daMember = New OleDb.OleDbDataAdapter(cQuery, mDrWeb.Conn)
         Dim dtMember As DataTable
         dtMember = New DataTable
         daMember.Fill(dtMember)
@@ -287,7 +287,7 @@ Partial Public Class WS_EOrder
 
         Next
 
-        asii.Conn.Close()
+        mDrWeb.Conn.Close()
 
         Return dtResult
 
