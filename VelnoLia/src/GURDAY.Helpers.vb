@@ -5,12 +5,12 @@ Partial Public Class GURDAY
     ''' <summary>
     ''' First and last year of the period m기간시작일..m기간종료일: 중복제거 reads one year column per year.
     ''' </summary>
-    Private ReadOnly Property uhe() As Integer
+    Private ReadOnly Property m시작연도() As Integer
         Get
             Return CInt(util.drVAL(util.drLEFT(m기간시작일, 4), True))
         End Get
     End Property
-    Private ReadOnly Property uhf() As Integer
+    Private ReadOnly Property m종료연도() As Integer
         Get
             Return CInt(util.drVAL(util.drLEFT(m기간종료일, 4), True))
         End Get

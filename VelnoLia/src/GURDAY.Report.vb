@@ -175,7 +175,7 @@ Partial Public Class GURDAY
         Else
             mGUBN = "gubn='입고'"
         End If
-        For iCOL = uhe To uhf
+        For iCOL = m시작연도 To m종료연도
             If ck개별거래처.Checked = False Then
                 strCmd = "SELECT sudang," & cYY(iCOL) & ",pnumber,code FROM abook WHERE print=' '"
                 strCmd = strCmd & " and date >= #" & m기간시작일 & "# and date <=#" & m기간종료일 & "# and " & mGUBN
