@@ -100,11 +100,11 @@ Public Class EX_InsertPicturesinExcel
             xls.Quit()
 
             ' Releases the COM references after Quit so the Excel process can exit.
-            oph(xls) : oph(book) : oph(sheet)
+            F개체해제(xls) : F개체해제(book) : F개체해제(sheet)
         End Try
     End Sub
 
-    Private Sub oph(ByVal a As Object)
+    Private Sub F개체해제(ByVal a As Object)
 
         Try
             ' ReleaseComObject throws when a is not a COM object; that error is swallowed, and
