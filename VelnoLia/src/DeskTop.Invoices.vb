@@ -17,7 +17,7 @@ Partial Public Class DeskTop
     ''' Item code of the first listed row, set in J희망품목 and passed to ItemUT.ItemRead to fill the
     ''' selected-item label.
     ''' </summary>
-    Dim gur As Integer
+    Dim m선택품목코드 As Integer
 
 
     ''' <summary>
@@ -51,9 +51,9 @@ Partial Public Class DeskTop
             If .RowCount > 0 Then
                 .AddSelection(0, 0, 1, 1)
                 .SetActiveCell(0, 0)
-                ' Option Strict Off lets the cell text convert implicitly to the Integer gur.
-                gur = .Cells(0, m품목열.pos(용어영단어.상품코드, True, True)).Text
-                lb선택품목.Text = ItemUT.ItemRead(Conn.CS, gur, False, False)
+                ' Option Strict Off lets the cell text convert implicitly to the Integer m선택품목코드.
+                m선택품목코드 = .Cells(0, m품목열.pos(용어영단어.상품코드, True, True)).Text
+                lb선택품목.Text = ItemUT.ItemRead(Conn.CS, m선택품목코드, False, False)
             End If
 
         End With
