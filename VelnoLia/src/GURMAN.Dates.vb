@@ -353,9 +353,9 @@ Partial Public Class GURMAN
 
     Private Sub ck오늘_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ck오늘.CheckedChanged
         ' Both guards must pass before any picker is reformatted, so the handler is inert while
-        ' input is blocked or uoe is False.
+        ' input is blocked or m로드완료 is False.
         If 입력금지상태() Then Exit Sub
-        If uoe = False Then Exit Sub
+        If m로드완료 = False Then Exit Sub
 
         dt1.Format = DateTimePickerFormat.Custom
         dt1.CustomFormat = "yy.M.d (ddd)"
@@ -480,10 +480,10 @@ Partial Public Class GURMAN
     ck소계색상표시.CheckedChanged, ck회계거래처자동회계용.CheckedChanged, ck팩스.CheckedChanged, ck주소.CheckedChanged, _
     ck이메일.CheckedChanged, ck휴대폰.CheckedChanged, ck전화번호.CheckedChanged, ck담당.CheckedChanged, _
     ck내부코드.CheckedChanged, ck품목별집계.CheckedChanged, ck상호타이틀.CheckedChanged
-        ' Shares the guards used by ck오늘_CheckedChanged, so changes to Checked made while uoe is False leave the
+        ' Shares the guards used by ck오늘_CheckedChanged, so changes to Checked made while m로드완료 is False leave the
         ' colours as they are.
         If 입력금지상태() Then Exit Sub
-        If uoe = False Then Exit Sub
+        If m로드완료 = False Then Exit Sub
         Dim li As Integer
         ' Every entry in m옵션체크목록 is recoloured, not just the sender: ticked boxes become blue and
         ' unticked ones black after any single change.

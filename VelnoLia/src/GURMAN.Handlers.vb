@@ -9,10 +9,10 @@ Partial Public Class GURMAN
     ''' </summary>
     Private uob, uoc, uod As String
     ''' <summary>
-    ''' uor is only updated while uoe is true, so layout changes made before that flag is set are
+    ''' m출력양식 is only updated while m로드완료 is true, so layout changes made before that flag is set are
     ''' ignored.
     ''' </summary>
-    Private uoe As Boolean : Private uor As Integer
+    Private m로드완료 As Boolean : Private m출력양식 As Integer
     Private uou As String
     Private uov As String
     Private uow As String
@@ -23,8 +23,8 @@ Partial Public Class GURMAN
     Private upb As String
     Private upc As String
     Private upd As String
-    Private upe As String
-    Private upf As String
+    Private m전표거래처명 As String
+    Private m전표대체처명 As String
     Private upg As String
     Private uph As Integer : Private upi, upj, upk As Decimal
     Private upl As String
@@ -46,10 +46,10 @@ Partial Public Class GURMAN
     ''' </summary>
     Private uwi As Boolean : Private uwj As String
     ''' <summary>
-    ''' uzo holds labels in column 1 and formatted values in column 2, rows 1 to 9. uzr and uzs are
+    ''' uzo holds labels in column 1 and formatted values in column 2, rows 1 to 9. m소계출력 and m집계합산 are
     ''' 1-based, so 0 means no choice has been made yet.
     ''' </summary>
-    Private m거래자료 As DataTable : Private uzo(,) As String : Private uzr, uzs As Integer
+    Private m거래자료 As DataTable : Private uzo(,) As String : Private m소계출력, m집계합산 As Integer
 
     ''' <summary>
     ''' The list is rebuilt only on OK, from checked dialog rows only: subitem 1 becomes the text
@@ -94,19 +94,19 @@ Partial Public Class GURMAN
         End Select
     End Sub
     Private Sub cb출력양식_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb출력양식.SelectedIndexChanged
-        If uoe Then : uor = cb출력양식.SelectedIndex + 1
+        If m로드완료 Then : m출력양식 = cb출력양식.SelectedIndex + 1
             ' bt양식변경_Click only accepts layouts 1, 4 and 6, and passes 37, 38 and 39 to frm양식변경. For all
             ' other layouts the button is disabled.
-            If uor = 1 Or uor = 4 Or uor = 6 Then
+            If m출력양식 = 1 Or m출력양식 = 4 Or m출력양식 = 6 Then
                 bt양식변경.Enabled = ChkPass("1744934", 70, "") : F라이트제한()
             Else : bt양식변경.Enabled = False : End If
         End If
     End Sub
     Private Sub cb소계출력_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb소계출력.SelectedIndexChanged
-        uzr = cb소계출력.SelectedIndex + 1
+        m소계출력 = cb소계출력.SelectedIndex + 1
     End Sub
     Private Sub cb집계합산_SelectedIndexChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles cb집계합산.SelectedIndexChanged
-        uzs = cb집계합산.SelectedIndex + 1
+        m집계합산 = cb집계합산.SelectedIndex + 1
     End Sub
     Private Sub tb거래처_GotFocus(ByVal a As System.Object, ByVal b As System.EventArgs) Handles tb거래처.GotFocus
         Select Case cfgFHAN_ON1
@@ -192,7 +192,7 @@ Partial Public Class GURMAN
         a.Cells(k, 0).ColumnSpan = a.ColumnCount : a.Cells(k, 0).Text = svCOMPB1
     End Sub
     Private Sub bt양식변경_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles bt양식변경.Click
-        Select Case uor
+        Select Case m출력양식
             Case 1 : Dim c As New frm양식변경(37) : c.ShowDialog() : c.Dispose()
             Case 4 : Dim d As New frm양식변경(38) : d.ShowDialog() : d.Dispose()
             Case 6 : Dim h As New frm양식변경(39) : h.ShowDialog() : h.Dispose()
@@ -207,7 +207,7 @@ Partial Public Class GURMAN
         upz = WR.Item("1745682") : m거래일자 = WR.Item("1745700") : upy = WR.Item("1745714") : m전표구분 = WR.Item("1745724")
         m전표거래처 = WR.Item("1745736") : m전표대체처 = WR.Item("1745748") : upu = WR.Item("1745764") : m전표수량 = WR.Item("1745784")
         uqb = WR.Item("1745792") : uqc = WR.Item("1745802") : m전표금액 = WR.Item("1745816") : m전표부가세 = WR.Item("1745826")
-        ups = WR.Item("1745836") : upt = NullToStr(WR.Item("1745848")) : upe = WR.Item("1745862") : upf = WR.Item("1745878")
+        ups = WR.Item("1745836") : upt = NullToStr(WR.Item("1745848")) : m전표거래처명 = WR.Item("1745862") : m전표대체처명 = WR.Item("1745878")
         upd = WR.Item("1745896") : upg = WR.Item("1745912") : uou = WR.Item("1745928") : uov = WR.Item("1745940")
         uow = WR.Item("1745950") : upi = WR.Item("1745964") : uox = WR.Item("1745974") : uoy = NullToStr(WR.Item("1745988"))
         uph = WR.Item("1746002") : uoz = NullToStr(WR.Item("1746022")) : upa = NullToStr(WR.Item("1746034"))

@@ -151,21 +151,21 @@ Partial Public Class GURMAN
                 ' Only rows whose year-bound value lies between those of uos and uot are posted
                 ' and displayed.
                 If util.YEAR4(m거래일자) >= util.YEAR4(uos) And util.YEAR4(m거래일자) <= util.YEAR4(uot) Then
-                    ' uwg and uwh are taken from whichever side of the row is not mCust; uwh is
+                    ' m상대거래처코드 and m상대거래처명 are taken from whichever side of the row is not mCust; m상대거래처명 is
                     ' trimmed into the description text.
                     If mCust = m전표거래처 Then
-                        uwg = m전표대체처
-                        uwh = upf
+                        m상대거래처코드 = m전표대체처
+                        m상대거래처명 = m전표대체처명
                     Else
-                        uwg = m전표거래처
-                        uwh = upe
+                        m상대거래처코드 = m전표거래처
+                        m상대거래처명 = m전표거래처명
                     End If
 
                     If m전표구분 = 11 Or m전표구분 = 12 Then                   '11:출고 12:입고
                         ' The description gets a formatted m전표부가세 prefix only when m전표부가세 is positive,
-                        ' then uwh and ups joined by fixed strings.
-                        uqg = util.StrIF(m전표부가세 > 0, util.TRA(m전표부가세, StringTable.Read(1730004), StringTable.Read(1730030), -1, -1), "") + _
-                        StringTable.Read(1730036) + util.TRIM(uwh) + _
+                        ' then m상대거래처명 and ups joined by fixed strings.
+                        m적요 = util.StrIF(m전표부가세 > 0, util.TRA(m전표부가세, StringTable.Read(1730004), StringTable.Read(1730030), -1, -1), "") + _
+                        StringTable.Read(1730036) + util.TRIM(m상대거래처명) + _
                         StringTable.Read(1730042) + ups
                         If mCust = m전표거래처 And mCust = m전표대체처 Then 'mCust : 거래처코드 위치
                         Else
@@ -178,8 +178,8 @@ Partial Public Class GURMAN
                         dCHA1 = m전표금액
                         dCHA2 = m전표부가세
                     ElseIf m전표구분 = 29 Or m전표구분 = 30 Then               '수입, 수입환원
-                        uqg = util.StrIF(m전표부가세 > 0, util.TRA(m전표부가세, StringTable.Read(1730048), StringTable.Read(1730074), -1, -1), "") + _
-                        StringTable.Read(1730080) + util.TRIM(uwh) + _
+                        m적요 = util.StrIF(m전표부가세 > 0, util.TRA(m전표부가세, StringTable.Read(1730048), StringTable.Read(1730074), -1, -1), "") + _
+                        StringTable.Read(1730080) + util.TRIM(m상대거래처명) + _
                         StringTable.Read(1730086) + ups
                         ' Types 29 and 30 always post to m총잔액 through DAECHAF, whichever side mCust
                         ' is on.
@@ -187,17 +187,17 @@ Partial Public Class GURMAN
                         dCHA1 = m전표금액
                         dCHA2 = m전표부가세
                     ElseIf m전표구분 = 5 Or m전표구분 = 6 Or m전표구분 = 9 Then
-                        uqg = ups
+                        m적요 = ups
                         m총잔액 += MainUt.DAECHAF(m전표구분, m전표대체처, m전표금액, m전표부가세)
                         dCHA1 = m전표금액
                         dCHA2 = m전표부가세
                     ElseIf m전표구분 = 7 Or m전표구분 = 8 Then
-                        uqg = MainUt.BISTR(m전표수량, 5, 0, "") + StringTable.Read(1730092) + ups
+                        m적요 = MainUt.BISTR(m전표수량, 5, 0, "") + StringTable.Read(1730092) + ups
                         m총잔액 += MainUt.DAECHAF(m전표구분, m전표대체처, m전표금액, m전표부가세)
                         dCHA1 = m전표금액
                         dCHA2 = m전표부가세
                     ElseIf m전표구분 = 28 Or m전표구분 = 31 Then               '외상매출,외상매출 반품
-                        uqg = StringTable.Read(1730098) + util.TRIM(uwh) + StringTable.Read(1730104) + ups
+                        m적요 = StringTable.Read(1730098) + util.TRIM(m상대거래처명) + StringTable.Read(1730104) + ups
                         If mCust = m전표거래처 And mCust = m전표대체처 Then 'mCust : 거래처코드 위치
                         Else
                             If mCust = m전표거래처 Then
@@ -230,7 +230,7 @@ Partial Public Class GURMAN
                             If iCNT = 1 Then
                                 ' The description comes from the first row only: uou, then the
                                 ' formatted uqc and m전표수량.
-                                uqg = util.TRIM(uou) + StringTable.Read(1730110) + util.TRA(uqc, config.xxPICPR, StringTable.Read(1730118), -1, -1).Trim() + StringTable.Read(1730124) + util.TRA(m전표수량, config.xxPICEA, StringTable.Read(1730130), -1, -1).Trim()
+                                m적요 = util.TRIM(uou) + StringTable.Read(1730110) + util.TRA(uqc, config.xxPICPR, StringTable.Read(1730118), -1, -1).Trim() + StringTable.Read(1730124) + util.TRA(m전표수량, config.xxPICEA, StringTable.Read(1730130), -1, -1).Trim()
                             End If
                             If mCust = m전표거래처 And mCust = m전표대체처 Then 'mCust : 거래처코드 위치
                             Else
@@ -279,7 +279,7 @@ Partial Public Class GURMAN
 
                         ' The suffix marks lines that merged more than one row.
                         If iCNT > 1 Then
-                            uqg = uqg + StringTable.Read(1730150)
+                            m적요 = m적요 + StringTable.Read(1730150)
                         End If
 
                     End If
@@ -289,7 +289,7 @@ Partial Public Class GURMAN
                     ' Every in-range row gets a line, even when its type matches no posting
                     ' branch; such a line shows no amounts and leaves the balance unchanged.
                     sp.Cells(irow, m출력폼.pos(StringTable.Read(1730156), True)).Text = MainUt.KSTR2(m전표구분, 0)
-                    sp.Cells(irow, m출력폼.pos(StringTable.Read(1730164), True)).Text = uqg
+                    sp.Cells(irow, m출력폼.pos(StringTable.Read(1730164), True)).Text = m적요
 
                     ' The date is shown only when it differs from the last date displayed, so
                     ' further rows with the same m거래일자 leave it blank.

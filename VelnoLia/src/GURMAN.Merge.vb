@@ -4,7 +4,7 @@ Partial Public Class GURMAN
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The mode in uzs picks how F중복행합치기 merges rows: 2 matches on one key column, 3 to 7 also match on
+    ''' The mode in m집계합산 picks how F중복행합치기 merges rows: 2 matches on one key column, 3 to 7 also match on
     ''' more columns, and any other value skips merging and only copies rows.
     ''' </summary>
 
@@ -17,13 +17,13 @@ Partial Public Class GURMAN
         Dim i, j, k, k1, k4, k111, r As Integer
         Dim t1, t2, t11, t22 As String
 
-        ' s keeps one running total for each field in m출력폼.spFIELD; for modes 3 to 6, t(uzs) gives
+        ' s keeps one running total for each field in m출력폼.spFIELD; for modes 3 to 6, t(m집계합산) gives
         ' the key of the extra column compared between rows.
         Dim s(m출력폼.spFIELD.GetUpperBound(0)) As Decimal : Dim t() As String = {en("1733416"), en("1733422"), en("1733428"), en("1733434"), en("1733454"), en("1733466"), en("1733480")}
         ' tt is read from the last row before any merging, so mode 7 can restore it on the last
         ' appended row.
         Dim z As Integer = b.RowCount - 1 : Dim tt As String = b.Cells(z, m출력폼.pos(en("1733488"), True)).Text
-        Select Case uzs
+        Select Case m집계합산
             Case 2
                 ' The upper bound is evaluated once, but rows get removed during the loop, so the
                 ' check at the bottom stops it once i reaches the shrunken last row.
@@ -80,11 +80,11 @@ Partial Public Class GURMAN
                     ' same key and a positive k4.
                     k1 = CInt(b.Cells(i, m출력폼.pos(en("1733608"), True)).Text) : k4 = CInt(b.Cells(i, m출력폼.pos(en("1733620"), True)).Text)
                     t1 = b.Cells(i, m출력폼.pos(en("1733640"), True)).Text
-                    If uzs = 7 Then
+                    If m집계합산 = 7 Then
                         ' In mode 7, t2 joins two columns, so both must agree.
                         t2 = b.Cells(i, m출력폼.pos(en("1733648"), True)).Text & b.Cells(i, m출력폼.pos(en("1733668"), True)).Text
                     Else
-                        t2 = b.Cells(i, m출력폼.pos(CStr(t(uzs)), True)).Text
+                        t2 = b.Cells(i, m출력폼.pos(CStr(t(m집계합산)), True)).Text
                     End If
                     util.AFILL(s, 0)
                     r = 0
@@ -94,10 +94,10 @@ Partial Public Class GURMAN
                     Dim t3 As String = ""
                     For k = b.RowCount - 1 To i + 1 Step -1
                         k111 = CInt(b.Cells(k, m출력폼.pos(en("1733676"), True)).Text) : t11 = b.Cells(k, m출력폼.pos(en("1733688"), True)).Text
-                        If uzs = 7 Then
+                        If m집계합산 = 7 Then
                             t22 = b.Cells(k, m출력폼.pos(en("1733696"), True)).Text & b.Cells(k, m출력폼.pos(en("1733716"), True)).Text
                         Else
-                            t22 = b.Cells(k, m출력폼.pos(CStr(t(uzs)), True)).Text
+                            t22 = b.Cells(k, m출력폼.pos(CStr(t(m집계합산)), True)).Text
                         End If
                         If k4 > 0 AndAlso k1 = k111 AndAlso t1 = t11 AndAlso t2 = t22 Then
                             If t3 = "" Then t3 = b.Cells(k, m출력폼.pos(en("1733724"), True)).Text
@@ -134,7 +134,7 @@ Partial Public Class GURMAN
             Next
             ' In mode 7, this column is blanked on every appended row except the last, which gets
             ' the value saved in tt.
-            If uzs = 7 Then
+            If m집계합산 = 7 Then
                 If i = b.RowCount - 1 Then
                     a.Cells(z, m출력폼.pos(en("1733770"), True)).Text = tt
                 Else

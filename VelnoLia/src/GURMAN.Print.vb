@@ -14,7 +14,7 @@ Partial Public Class GURMAN
     ''' Progress count that F진행표시 copies into PBar1, reset to 0 by every F실행상태설정 call.
     ''' </summary>
     Private m진행수 As Integer
-    Private uoh As Boolean
+    Private m복수거래처출력 As Boolean
     ''' <summary>
     ''' Start time in seconds, the base for the elapsed time shown by the tick.
     ''' </summary>
@@ -40,11 +40,11 @@ Partial Public Class GURMAN
         If tSec > 0 Then
             lbTIME.Text = util.ToTIME(tSec, False)
         End If
-        If uoh = True Then
-            ' The timer is stopped and uoh is cleared before ShowDialog blocks, so a later tick
+        If m복수거래처출력 = True Then
+            ' The timer is stopped and m복수거래처출력 is cleared before ShowDialog blocks, so a later tick
             ' cannot show the window twice.
             F실행상태설정(False)
-            uoh = False
+            m복수거래처출력 = False
             If is모달폼 = True Then
                 m출력폼.MinimizeBox = False
                 m출력폼.ShowDialog()
@@ -77,7 +77,7 @@ Partial Public Class GURMAN
         lv복수거래처.Enabled = Not isRunning
         If isRunning = True Then
             m시작초 = util.ToSECOND(Now)
-            uoh = False
+            m복수거래처출력 = False
             bt종료.Text = "중단"
         Else
             Cursor = Cursors.Arrow
@@ -107,10 +107,10 @@ Partial Public Class GURMAN
         ' Layout 6 is allowed only when VIP유료 or F특수업종(24) is true; otherwise the first layout is
         ' used.
         If Not (VIP유료(False) Or F특수업종(24)) Then
-            If uor = 6 Then
+            If m출력양식 = 6 Then
                 MsgBox("영수증기능은 지원하지않는 기능입니다.")
                 cb출력양식.SelectedIndex = 0
-                uor = cb출력양식.SelectedIndex + 1
+                m출력양식 = cb출력양식.SelectedIndex + 1
             End If
         End If
 
@@ -118,10 +118,10 @@ Partial Public Class GURMAN
         Dim 지원양식() As Integer = {1, 4, 5}
         ' In 관리 mode only layouts 1, 4 and 5 are allowed; any other layout switches to layout 4
         ' and returns without printing.
-        If is관리 And util.ASCAN(지원양식, uor) = -1 Then
+        If is관리 And util.ASCAN(지원양식, m출력양식) = -1 Then
             MsgBox("관리작업에서는 매출1,매출2(2개폼),판매5 양식만 지원합니다.")
             cb출력양식.SelectedIndex = 3
-            uor = cb출력양식.SelectedIndex + 1
+            m출력양식 = cb출력양식.SelectedIndex + 1
             Exit Sub
         End If
 

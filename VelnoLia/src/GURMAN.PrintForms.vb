@@ -8,7 +8,7 @@ Partial Public Class GURMAN
         fpPRINT = m출력폼
         bl_복수거래처Flag = False
         복수거래처출력()
-        uoh = bl_복수거래처Flag
+        m복수거래처출력 = bl_복수거래처Flag
     End Sub
 
     ''' <summary>

@@ -84,10 +84,10 @@ Partial Public Class GURMAN
                 ' Only records whose YEAR4 value lies within uos..uot get date rows and period
                 ' totals.
                 If util.YEAR4(m거래일자) >= util.YEAR4(uos) And util.YEAR4(m거래일자) <= util.YEAR4(uot) Then
-                    ' A new date row opens when the label differs from uqt. With uor = 2 the label
+                    ' A new date row opens when the label differs from uqt. With m출력양식 = 2 the label
                     ' is the full m거래일자, otherwise its first five characters, so dates sharing those
                     ' characters fall into one row.
-                    If uqt <> util.StrIF(uor = 2, m거래일자, util.drLEFT(m거래일자, 5)) Then
+                    If uqt <> util.StrIF(m출력양식 = 2, m거래일자, util.drLEFT(m거래일자, 5)) Then
                         ' vaj runs before each new date row unless uwf is True. Clearing uwf
                         ' afterwards means every later date change calls it, and the call after
                         ' the loop covers the last group.
@@ -97,8 +97,8 @@ Partial Public Class GURMAN
                         uwf = False
                         .RowCount += 1
                         dr = .RowCount - 1
-                        .Cells(dr, m출력폼.pos("日付", True)).Text = util.StrIF(uor = 2, m거래일자, util.drLEFT(m거래일자, 5))
-                        If uor = 2 Then uqt = m거래일자 Else uqt = util.drLEFT(m거래일자, 5)
+                        .Cells(dr, m출력폼.pos("日付", True)).Text = util.StrIF(m출력양식 = 2, m거래일자, util.drLEFT(m거래일자, 5))
+                        If m출력양식 = 2 Then uqt = m거래일자 Else uqt = util.drLEFT(m거래일자, 5)
                     End If
                     ' Each branch adds the record to its type's amount, count and m전표수량 buckets,
                     ' then moves m잔액 and m합계증가 or m합계감소; type codes not listed only affect the date

@@ -187,7 +187,7 @@ Partial Public Class GURMAN
     Private mDec007 As Decimal
     Private mDec008 As Decimal
     Private mStr42 As String
-    Private uqg As String
+    Private m적요 As String
     Private mStr44 As String
     Private mStr45 As String
     Private mFlag03 As Boolean
@@ -255,8 +255,8 @@ Partial Public Class GURMAN
     Private mFlag04 As Boolean
     Private mFlag05 As Boolean
 
-    Private uwg As Integer
-    Private uwh As String
+    Private m상대거래처코드 As Integer
+    Private m상대거래처명 As String
 
     Private mFlag06 As Boolean
     Private mStr55 As String
@@ -300,7 +300,7 @@ Partial Public Class GURMAN
     Private mInt24 As Integer
     Private uzt As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("GURMAN.uzt")
     Private uzu As String = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4("GURMAN.uzu")
-    Private uzv As String
+    Private m화면설정값 As String
     Private mTable3 As DataTable
 
     ''' <summary>
