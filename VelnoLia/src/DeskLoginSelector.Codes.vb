@@ -134,12 +134,12 @@ Partial Public Class DeskLoginSelector
             ' date 5, end time 6, remark 7.
             n체크박스열 = 0
             n공지ID열 = 1
-            fyn = 2
+            n번호열 = 2
             n시작열 = 3
-            fyp = 4
+            n시작시간열 = 4
             n종료열 = 5
-            fyr = 6
-            fys = 7
+            n종료시간열 = 6
+            n비고열 = 7
 
             '=======================================================================
             '== 그리드에 헤더 표시 ==
@@ -155,12 +155,12 @@ Partial Public Class DeskLoginSelector
                 ' is swallowed, and the column setup loop below still runs.
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, n체크박스열).Text = "선택"
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, n공지ID열).Text = "공지ID"
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fyn).Text = "번호"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n번호열).Text = "번호"
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, n시작열).Text = "시작일"
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fyp).Text = "시작시간"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n시작시간열).Text = "시작시간"
                 Me.fp1_Sheet1.ColumnHeader.Cells(0, n종료열).Text = "종료일"
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fyr).Text = "종료시간"
-                Me.fp1_Sheet1.ColumnHeader.Cells(0, fys).Text = "비고"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n종료시간열).Text = "종료시간"
+                Me.fp1_Sheet1.ColumnHeader.Cells(0, n비고열).Text = "비고"
 
             Catch excep As Exception
 
@@ -173,9 +173,9 @@ Partial Public Class DeskLoginSelector
 
                 If i = n체크박스열 Then
                     Me.fp1.ActiveSheet.SetColumnWidth(i, 50)
-                ElseIf i = fyn Then
+                ElseIf i = n번호열 Then
                     Me.fp1.ActiveSheet.SetColumnWidth(i, 40)
-                ElseIf i = fys Then
+                ElseIf i = n비고열 Then
                     Me.fp1.ActiveSheet.SetColumnWidth(i, 110)
                 Else
                     Me.fp1.ActiveSheet.SetColumnWidth(i, 60)
@@ -293,9 +293,9 @@ Partial Public Class DeskLoginSelector
 
         '=======================================================================
         '== 그리드 조회부분 ==
-        Me.fyi = New ArrayList
+        Me.a시작목록 = New ArrayList
         ' Both lists are recreated here, so they hold only the rows of this load.
-        Me.fyj = New ArrayList
+        Me.a종료목록 = New ArrayList
         With dsPasser
             Dim i As Integer
             ' When no rows come back, the grid is emptied but keeps n그리드열수 columns.
@@ -327,18 +327,18 @@ Partial Public Class DeskLoginSelector
                                     Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n공지ID열), .Item("Index"), "Label", False)
 
 
-                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyn), .Item("Query_번호"), "Label", True)
+                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n번호열), .Item("Query_번호"), "Label", True)
                                     Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n시작열), .Item("Query_일자보이기"), "Label", True)
-                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyp), .Item("Query_시작시간"), "Label", True)
+                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n시작시간열), .Item("Query_시작시간"), "Label", True)
                                     Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n종료열), .Item("Query_마지막일자보이기"), "Label", True)
-                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fyr), .Item("Query_마지막일시간"), "Label", True)
-                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, fys), .Item("Query_비고"), "label", False)
+                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n종료시간열), .Item("Query_마지막일시간"), "Label", True)
+                                    Call sUtil.fpCellType(fp1.ActiveSheet.Cells(i, n비고열), .Item("Query_비고"), "label", False)
 
                                     ' These values are added only after every field of the row has
                                     ' been read. A row that throws adds nothing, so list positions
                                     ' can differ from grid row numbers.
-                                    fyi.Add(fp1.ActiveSheet.Cells(i, n시작열).Value)
-                                    fyj.Add(fp1.ActiveSheet.Cells(i, n종료열).Value)
+                                    a시작목록.Add(fp1.ActiveSheet.Cells(i, n시작열).Value)
+                                    a종료목록.Add(fp1.ActiveSheet.Cells(i, n종료열).Value)
 
 
                                 Catch ex As Exception
@@ -692,17 +692,17 @@ Partial Public Class DeskLoginSelector
                 If getStr.Length = 10 AndAlso sz숫자.Length = 8 AndAlso i날짜구분1 = 4 AndAlso i날짜구분2 = 7 Then
                     Return True
                 End If
-            Case fyp, fyr
+            Case n시작시간열, n종료시간열
                 i시간구분 = getStr.IndexOf("")
                 If getStr.Length = 5 AndAlso sz숫자.Length = 4 AndAlso i시간구분 = 2 Then
                     Return True
                 End If
-            Case fyn
+            Case n번호열
                 i번호 = CInt(util.drVAL(sz숫자, True))
                 If (getStr.Length = 1 Or getStr.Length = 2) AndAlso i번호 > 0 AndAlso i번호 < 11 Then
                     Return True
                 End If
-            Case fys
+            Case n비고열
                 Return True
         End Select
 

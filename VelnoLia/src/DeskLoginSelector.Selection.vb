@@ -2,29 +2,29 @@ Imports System.Data.OleDb
 Partial Public Class DeskLoginSelector
     Inherits System.Windows.Forms.Form
 
-    Dim fxs As System.Drawing.Font
-    Dim fxt As System.Drawing.Font
-    Dim fxw As System.Drawing.Color
-    Dim fxy As System.Drawing.Color
-    Dim fya As System.Drawing.Color
-    Dim fyb As System.Drawing.Color
+    Dim f날짜글꼴 As System.Drawing.Font
+    Dim f기본글꼴 As System.Drawing.Font
+    Dim c선택배경색 As System.Drawing.Color
+    Dim c다른달배경색 As System.Drawing.Color
+    Dim c이번달배경색 As System.Drawing.Color
+    Dim c주말글자색 As System.Drawing.Color
     ''' <summary>
     ''' Date keys of the visible grid, indexed (week 0 to 5, weekday 0 to 6, Sunday first). F달력표시
     ''' fills it, and the entry painter and FP_EnterCell read it to turn a cell back into a date.
     ''' </summary>
     Dim s날짜키(,) As String
-    Dim fyi As ArrayList
-    Dim fyj As ArrayList
+    Dim a시작목록 As ArrayList
+    Dim a종료목록 As ArrayList
     ''' <summary>
     ''' Stays False until F달력초기화 has built the grid once, so dt0 changes made before that do not
     ''' redraw.
     ''' </summary>
     Dim b달력초기화 As Boolean
 
-    Dim fyn As Integer
-    Dim fyp As Integer
-    Dim fyr As Integer
-    Dim fys As Integer
+    Dim n번호열 As Integer
+    Dim n시작시간열 As Integer
+    Dim n종료시간열 As Integer
+    Dim n비고열 As Integer
     ''' <summary>
     ''' Redraw request. The month buttons and FP_EnterCell set it, and dt0_ValueChanged consumes and
     ''' clears it.
@@ -240,16 +240,16 @@ Partial Public Class DeskLoginSelector
 
         FpS.DefaultStyle.Locked = True
         FpS.RowHeaderVisible = False
-        FpS.DefaultStyle.Font = fxt
+        FpS.DefaultStyle.Font = f기본글꼴
         FpS.DefaultStyle.HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         FpS.DefaultStyle.VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
 
         ' Header columns 0 and 12 start the Sunday and Saturday pairs, which get their own fore
         ' color.
-        FpS.ColumnHeader.Cells(0, 0).ForeColor = fyb
-        FpS.SelectionBackColor = fxw
+        FpS.ColumnHeader.Cells(0, 0).ForeColor = c주말글자색
+        FpS.SelectionBackColor = c선택배경색
         FpS.SelectionStyle = FarPoint.Win.Spread.SelectionStyles.SelectionColors
-        FpS.ColumnHeader.Cells(0, 12).ForeColor = fyb
+        FpS.ColumnHeader.Cells(0, 12).ForeColor = c주말글자색
 
         ' A multiline text type lets entry cells wrap. The centered defaults here replace the left
         ' alignment set just above.
@@ -357,8 +357,8 @@ Partial Public Class DeskLoginSelector
             For CStD = 6 To 0 Step -1
                 FpS.Cells(0, CStD * 2).ColumnSpan = 2
                 FpS.Cells(0, CStD * 2).Text = LastDay1 - SPD
-                FpS.Cells(0, CStD * 2).Font = fxt
-                FpS.Cells(0, CStD * 2).BackColor = fxy
+                FpS.Cells(0, CStD * 2).Font = f기본글꼴
+                FpS.Cells(0, CStD * 2).BackColor = c다른달배경색
                 s날짜키(0, CStD) = DTOC4(New Date(PDate.Year, PDate.Month, FpS.Cells(0, CStD * 2).Text), False)
                 SPD = SPD + 1
             Next
@@ -373,8 +373,8 @@ Partial Public Class DeskLoginSelector
             With FpS.Cells(0, CStD * 2)
                 .ColumnSpan = 2
                 .Text = LastDay1 - SPD
-                .Font = fxt
-                .BackColor = fxy
+                .Font = f기본글꼴
+                .BackColor = c다른달배경색
             End With
 
             ' The day just written as text is read back to build the date.
@@ -401,14 +401,14 @@ Partial Public Class DeskLoginSelector
                     CPD = CPD + 1
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).ColumnSpan = 2
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).Text = CPD
-                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).Font = fxt
-                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).BackColor = fxy
+                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).Font = f기본글꼴
+                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).BackColor = c다른달배경색
                     s날짜키((RStM - 1), CCDow) = DTOC4(New Date(NDate.Year, NDate.Month, CPD), False)
                 Else
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).ColumnSpan = 2
                     FpS.Cells(((RStM - 1) * 2), CCDow * 2).Text = MyValue
-                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).Font = fxs
-                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).BackColor = fya
+                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).Font = f날짜글꼴
+                    FpS.Cells(((RStM - 1) * 2), CCDow * 2).BackColor = c이번달배경색
                     s날짜키((RStM - 1), CCDow) = DTOC4(New Date(dt0.Value.Year, dt0.Value.Month, MyValue), False)
                 End If
             Next
@@ -417,9 +417,9 @@ Partial Public Class DeskLoginSelector
 
     '휴가 및 회의표시/////////////////////////////////////////////////////////////////////////
     Private Sub F예약종표시()
-        ' Paints entries from fp1 onto the odd rows. The first pass writes each fp1 row whose fyj
-        ' entry contains a cell's key. The second spreads each fyi start up to its fyj end, and
-        ' the last pass colors the cells. fp1 rows are read by the same index as fyi and fyj, so
+        ' Paints entries from fp1 onto the odd rows. The first pass writes each fp1 row whose a종료목록
+        ' entry contains a cell's key. The second spreads each a시작목록 start up to its a종료목록 end, and
+        ' the last pass colors the cells. fp1 rows are read by the same index as a시작목록 and a종료목록, so
         ' these must stay aligned.
         Dim Rno As Integer, Rrg As Integer
         Dim Cno As Integer
@@ -447,15 +447,15 @@ Partial Public Class DeskLoginSelector
         If fp1_Sheet1.RowCount <= 0 Then
             Exit Sub
         End If
-        For Rno = 0 To fyj.Count - 1
-            BsS = "" & fp1.ActiveSheet.Cells(Rno, fyn).Value & ""
-            BeS = BsS & "|" & "~" & "|" & fp1.ActiveSheet.Cells(Rno, fyr).Value
-            BtS = BsS & "|" & fp1.ActiveSheet.Cells(Rno, fys).Value
+        For Rno = 0 To a종료목록.Count - 1
+            BsS = "" & fp1.ActiveSheet.Cells(Rno, n번호열).Value & ""
+            BeS = BsS & "|" & "~" & "|" & fp1.ActiveSheet.Cells(Rno, n종료시간열).Value
+            BtS = BsS & "|" & fp1.ActiveSheet.Cells(Rno, n비고열).Value
             For Rrg = 0 To 5
                 For Cno = 0 To 6
                     ' Any IndexOf result above -1 counts as a match. A match narrows the cell to
                     ' one column, leaving the right half free for a second entry.
-                    CRGOK = fyj(Rno).IndexOf(s날짜키(Rrg, Cno))
+                    CRGOK = a종료목록(Rno).IndexOf(s날짜키(Rrg, Cno))
                     If CRGOK > -1 Then
                         FpS.Cells(((Rrg * 2) + 1), (Cno * 2)).Text = BeS
                         FpS.Cells(((Rrg * 2) + 1), (Cno * 2)).Note = BtS
@@ -465,21 +465,21 @@ Partial Public Class DeskLoginSelector
             Next
         Next
 
-        For Rno = 0 To fyi.Count - 1
+        For Rno = 0 To a시작목록.Count - 1
             ArrWeek = New ArrayList()
-            SDate = CTOD(fyi(Rno))
+            SDate = CTOD(a시작목록(Rno))
             ' The day is added before the end test, so at least one day is listed and the end day
             ' is left out: start 10th, end 13th gives 10th, 11th, 12th. The end is compared as
             ' text, so keys must sort in date order.
             While True
                 ArrWeek.Add(DTOC4(SDate, False))
                 SDate = SDate.AddDays(1)
-                If DTOC4(SDate, False) >= fyj(Rno) Then Exit While
+                If DTOC4(SDate, False) >= a종료목록(Rno) Then Exit While
             End While
 
-            ArrDay = "" & fp1.ActiveSheet.Cells(Rno, fyn).Value & ""
-            AArrDay = ArrDay & "합계" & "" & "" & fp1.ActiveSheet.Cells(Rno, fyp).Value
-            AArrSay = ArrDay & "" & fp1.ActiveSheet.Cells(Rno, fys).Value
+            ArrDay = "" & fp1.ActiveSheet.Cells(Rno, n번호열).Value & ""
+            AArrDay = ArrDay & "합계" & "" & "" & fp1.ActiveSheet.Cells(Rno, n시작시간열).Value
+            AArrSay = ArrDay & "" & fp1.ActiveSheet.Cells(Rno, n비고열).Value
 
             For Rrg = 0 To 5
                 For Cno = 0 To 6
