@@ -4,7 +4,7 @@ Partial Public Class DeskDownLoad
     ''' <summary>
     ''' Becomes True only as the last step of DeskDownLoad_Load, after every grid and combo box has been set up.
     ''' </summary>
-    Dim fmx As Boolean    '폼로드완료 체크
+    Dim m로드완료 As Boolean    '폼로드완료 체크
     ''' <summary>
     ''' Holds the saved layout string read in F화면배치복원. Chars 1-18 hold four form values, and the rest
     ''' holds three-char column widths.
@@ -144,7 +144,7 @@ Partial Public Class DeskDownLoad
         cb그래프.Text = cb그래프.Items(0)
         cb작업.DataSource = New String() {ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(653116), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(653128), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(653140), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(653158), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(653178), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(653190), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(653204)}
         If p검색조건 > 0 Then cb작업.SelectedIndex = p검색조건 - 1
-        fmx = True
+        m로드완료 = True
     End Sub
 
     ''' <summary>

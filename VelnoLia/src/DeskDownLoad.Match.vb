@@ -332,10 +332,10 @@ Partial Public Class DeskDownLoad
     End Sub
 
     ''' <summary>
-    ''' fmx keeps a selection change from rebuilding the sheet until it is set.
+    ''' m로드완료 keeps a selection change from rebuilding the sheet until it is set.
     ''' </summary>
     Private Sub cb그래프_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb그래프.SelectedIndexChanged
-        If fmx Then
+        If m로드완료 Then
             F그래프시트작성()
         End If
 

@@ -503,10 +503,10 @@ Partial Public Class DeskDownLoad
 
     ''' <summary>
     ''' Stores the chosen job index plus one in p검색조건 and reloads with F목록읽기(0); this does nothing
-    ''' while fmx is False.
+    ''' while m로드완료 is False.
     ''' </summary>
     Private Sub cb작업_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb작업.SelectedIndexChanged
-        If Not fmx Then Exit Sub
+        If Not m로드완료 Then Exit Sub
         Me.p검색조건 = Me.cb작업.SelectedIndex + 1
         Call F목록읽기(0)
     End Sub

@@ -15,18 +15,18 @@ Partial Public Class DeskDownLoad
 #Region "폼 시작"
 
     ''' <summary>
-    ''' On each tick, when fmx is True and the 자동갱신 menu item is checked, Timer1_Tick reruns F목록읽기(0). It
+    ''' On each tick, when m로드완료 is True and the 자동갱신 menu item is checked, Timer1_Tick reruns F목록읽기(0). It
     ''' then stops and restarts Timer1, so the next interval is counted from the end of the
     ''' refresh rather than from the previous tick.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        If fmx = False Then Exit Sub
+        If m로드완료 = False Then Exit Sub
         If Me.ctm자동갱신.Checked = True Then
-            fmx = False
+            m로드완료 = False
             Call F목록읽기(0)
             Me.Timer1.Stop()
             Me.Timer1.Start()
-            fmx = True
+            m로드완료 = True
         End If
 
     End Sub
