@@ -52,7 +52,7 @@ Partial Public Class Desk통화관리창
 
     ''' <summary>
     ''' Run by tm2sec상태읽기 while the OpenAPI control is connected: refreshes the peers' phone status
-    ''' (the PHONESTATUS reply goes to jjl through j명령결과).
+    ''' (the PHONESTATUS reply goes to j전화상태처리 through j명령결과).
     ''' </summary>
     Private Sub CtiConnect()
         F상태강제조회()

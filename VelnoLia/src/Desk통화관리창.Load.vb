@@ -21,7 +21,7 @@ Partial Public Class Desk통화관리창
     ''' the call list over a short-lived OLE DB connection before handing off to j통화관리창_로드. A login
     ''' result of ACCEPT re-runs the login connect. Any other login result, except one containing
     ''' TRUNKNAME, is parsed into an extension-and-line status string and starts the call-time
-    ''' timer. Command results carrying PHONESTATUS go to jjl, and network and command errors are
+    ''' timer. Command results carrying PHONESTATUS go to j전화상태처리, and network and command errors are
     ''' written to the log box.
     ''' </summary>
     Private Sub j폼로드(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -254,10 +254,10 @@ Partial Public Class Desk통화관리창
 
         If drAT("PHONESTATUS", mbstrResult, False) > 0 Then
             Dim L() As String
-            ' The text after "PHONESTATUS " is handed to jjl. Results without that marker reach
+            ' The text after "PHONESTATUS " is handed to j전화상태처리. Results without that marker reach
             ' only the log.
             L = drSPLIT(mbstrResult, "PHONESTATUS ", 2, 1000)
-            jjl(L(1))
+            j전화상태처리(L(1))
 
             If ck상태.Checked Then tb로그박스.AppendText(eventArgs.bstrCommandResult.ToString & "  (phone status bitmask)" & vbNewLine)
         Else

@@ -42,7 +42,7 @@ Partial Class Desk통화관리창
     Private Sub j통화목록SET(ByVal cn As OleDbConnection)
     End Sub
 
-    Private Sub jjl(ByVal p상태 As String)
+    Private Sub j전화상태처리(ByVal p상태 As String)
     End Sub
 
     Private Sub Q_vv_Con로그업데이트()
