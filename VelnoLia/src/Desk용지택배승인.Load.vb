@@ -10,7 +10,7 @@ Partial Public Class Desk용지택배승인
     ''' Set once in Load by joining two fixed strings around the sheet's row count at that moment.
     ''' </summary>
     Dim ihp As String
-    Dim ihv() As String
+    Dim m_발송완료목록() As String
 
     ''' <summary>
     ''' Combo cell types for three columns; Load attaches each one to its column and then fills its
@@ -72,7 +72,7 @@ Partial Public Class Desk용지택배승인
     Private Sub Desk용지택배승인_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If StringDecoder.IsBlocked(3856) = True Then Exit Sub
         Me.KeyPreview = True
-        Me.cb발송완료.DataSource = ihv
+        Me.cb발송완료.DataSource = m_발송완료목록
         Me.lb다운로드중.Visible = False
         ' All three date pickers start at the server clock rather than the local machine's time.
         Me.dt1.Value = config.x서버시계
