@@ -229,8 +229,8 @@ Partial Public Class Desk용지주문관리
         s2Z = "" : str주문구분 = ""
         ' The five lists are parallel and share one index per recognised item: code, n4Z, count,
         ' unit price and amount. n2Z is only declared, so it starts at zero.
-        ibe = New List(Of String) : m_순번목록 = New List(Of Integer) : ibg = New List(Of Integer)
-        ibh = New List(Of Integer) : m_금액목록 = New List(Of Integer)
+        ibe = New List(Of String) : m_순번목록 = New List(Of Integer) : m_수량목록 = New List(Of Integer)
+        m_단가목록 = New List(Of Integer) : m_금액목록 = New List(Of Integer)
 
         '- - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - - -
         For i = 0 To ST.Length - 1
@@ -324,7 +324,7 @@ Partial Public Class Desk용지주문관리
                     str주문구분 = str주문구분 + s2Z + ","
                 End If
 
-                ibe.Add(s2Z) : m_순번목록.Add(n4Z) : ibg.Add(n3) : ibh.Add(n5단가) : m_금액목록.Add(n5금액)
+                ibe.Add(s2Z) : m_순번목록.Add(n4Z) : m_수량목록.Add(n3) : m_단가목록.Add(n5단가) : m_금액목록.Add(n5금액)
 
             End If
         Next i
@@ -333,7 +333,7 @@ Partial Public Class Desk용지주문관리
         If str주문구분 = "" Then
             bY = False
             str주문구분 = "A1"
-            ibe.Add(str주문구분) : m_순번목록.Add(1200) : ibg.Add(1) : ibh.Add(45000) : m_금액목록.Add(495)
+            ibe.Add(str주문구분) : m_순번목록.Add(1200) : m_수량목록.Add(1) : m_단가목록.Add(45000) : m_금액목록.Add(495)
             n2Z = 30 : d = 1
         End If
 

@@ -16,7 +16,7 @@ Partial Public Class Desk용지주문관리
     ''' When True, the next Msn_Save sets iap to "Y", which enables the email and text message, and
     ''' then clears this flag so only that one save sends them.
     ''' </summary>
-    Private hzn As Boolean '답변자동접수
+    Private m_답변자동접수 As Boolean '답변자동접수
     ''' <summary>
     ''' The FAQ combo and the date picker handlers ignore changes while this is False.
     ''' </summary>
@@ -215,11 +215,11 @@ Partial Public Class Desk용지주문관리
         End If
         iar = tb답변자.Text
         iao = tb답변.Text
-        ' Example: with hzn True, iap becomes "Y" and hzn returns to False, so a second save right
+        ' Example: with m_답변자동접수 True, iap becomes "Y" and m_답변자동접수 returns to False, so a second save right
         ' after sends nothing.
-        If hzn Then
+        If m_답변자동접수 Then
             iap = "Y"
-            hzn = False '접수만 처리하거나 포커스이동
+            m_답변자동접수 = False '접수만 처리하거나 포커스이동
         Else
             iap = "N"
         End If

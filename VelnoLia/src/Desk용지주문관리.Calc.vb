@@ -204,7 +204,7 @@ Partial Public Class Desk용지주문관리
       ' m_공급가합계 and m_세액합계 start at zero here and add up the supply amount and tax of the item rows.
       m_공급가합계 = 0 : m_세액합계 = 0
       If 거래처명 <> "" Then
-        ' One row is written per entry of ibe, taking 순번, 차변, 대변 and 사원코드 from m_순번목록, ibh, ibg and m_금액목록
+        ' One row is written per entry of ibe, taking 순번, 차변, 대변 and 사원코드 from m_순번목록, m_단가목록, m_수량목록 and m_금액목록
         ' at the same index.
         For i = 0 To ibe.Count - 1
           cmd.Parameters(0).Value = 전표번호
@@ -214,12 +214,12 @@ Partial Public Class Desk용지주문관리
           cmd.Parameters(4).Value = 고객코드
           cmd.Parameters(5).Value = 3
           cmd.Parameters(6).Value = ibd.예금주 & " " & 입금일 & " " & ibd.입금액.ToString
-          cmd.Parameters(7).Value = ibh(i)
-          cmd.Parameters(8).Value = ibg(i)
-          ' 공급가액 is ibg times ibh and 부가세 is a tenth of it; for example ibg 3 and ibh 2000 give 6000
+          cmd.Parameters(7).Value = m_단가목록(i)
+          cmd.Parameters(8).Value = m_수량목록(i)
+          ' 공급가액 is m_수량목록 times m_단가목록 and 부가세 is a tenth of it; for example m_수량목록 3 and m_단가목록 2000 give 6000
           ' and 600.
-          cmd.Parameters(9).Value = ibg(i) * ibh(i)
-          cmd.Parameters(10).Value = ibg(i) * ibh(i) * 0.1
+          cmd.Parameters(9).Value = m_수량목록(i) * m_단가목록(i)
+          cmd.Parameters(10).Value = m_수량목록(i) * m_단가목록(i) * 0.1
           m_공급가합계 += cmd.Parameters(9).Value : m_세액합계 += cmd.Parameters(10).Value
           cmd.Parameters(11).Value = config.cfg영업고정코드
           cmd.Parameters(12).Value = 0

@@ -16,7 +16,7 @@ Partial Public Class Desk용지주문관리
     ''' fp_EnterCell writes the entered column index here, and fp_EditModeOn reads it and then puts
     ''' it back to 0.
     ''' </summary>
-    Private hzt As Int32 '수정시 셀칼라변경
+    Private m_편집열 As Int32 '수정시 셀칼라변경
 
     ''' <summary>
     ''' iab(0) is passed to GuraeGet and XBROW. Once a postal code is set, iab is cut down to that
@@ -204,9 +204,9 @@ Partial Public Class Desk용지주문관리
     Private Sub fp_EnterCell(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles fp.EnterCell
         'View에서 한칸씩 오른쪽으로 옮기면애 New Location은 이벤트 프로시져에서 전달받은 arg로 얻지만
         'Old Location은 Enter-Leave순서상 Cell이동후에 발생하므로 알수가 없군??
-        hzt = e.Column
+        m_편집열 = e.Column
         ' Entering any cell turns on edit mode straight away. This raises EditModeOn, which reads
-        ' the hzt just set.
+        ' the m_편집열 just set.
         fp.EditMode = True
     End Sub
 
@@ -220,7 +220,7 @@ Partial Public Class Desk용지주문관리
 
     Private Sub fp_EditModeOn(ByVal sender As Object, ByVal e As System.EventArgs) Handles fp.EditModeOn
         Dim xxx As FarPoint.Win.Spread.CellType.GeneralEditor
-        Select Case hzt
+        Select Case m_편집열
             ' Only the three deposit columns get the GreenYellow editor and keep the last cursor
             ' position.
             Case m_목록열위치.pos("예금주", True, True), m_목록열위치.pos("입금일자4자리DOT", True, True), m_목록열위치.pos("입금액", True, True)
@@ -230,7 +230,7 @@ Partial Public Class Desk용지주문관리
         End Select
         ' The reset means a later EditModeOn without a fresh EnterCell only matches a deposit
         ' column that sits at index 0.
-        hzt = 0
+        m_편집열 = 0
 
     End Sub
     Private Sub bt용지승인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt용지승인.Click

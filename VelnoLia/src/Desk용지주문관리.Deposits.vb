@@ -107,13 +107,13 @@ Partial Public Class Desk용지주문관리
 
         End If
     End Sub
-    Private hzb As Date
+    Private m_새로고침시각 As Date
     ''' <summary>
-    ''' Stamps the reload time in hzb, resets the message state, and hides the button while F주문목록읽기
+    ''' Stamps the reload time in m_새로고침시각, resets the message state, and hides the button while F주문목록읽기
     ''' reloads, then shows it again.
     ''' </summary>
     Private Sub F목록새로고침(ByVal a As OleDb.OleDbConnection, Optional ByVal b As Integer = -1)
-        hzb = Now()
+        m_새로고침시각 = Now()
 
         OCommMsgBank.set초기화("796264")
         bt수정답하기.Visible = False

@@ -134,7 +134,7 @@ Partial Public Class Desk용지주문관리
     ''' When the caption is "종료", this only closes the form. When the caption is "수정취소", set by
     ''' CompayBtt(False), the user is asked how to leave editing. A Yes on the hza path restores
     ''' browse mode and reloads through tuS. In the return path, Yes marks the order as '&lt;반품&gt;'
-    ''' and then restores, No sets hzn only for the length of the qtau call, and Cancel just
+    ''' and then restores, No sets m_답변자동접수 only for the length of the qtau call, and Cancel just
     ''' restores the buttons.
     ''' </summary>
     Private Sub waitForDefaultBtn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt종료.Click
@@ -170,9 +170,9 @@ Partial Public Class Desk용지주문관리
                     ck자동갱신.Checked = True
 
                 Case DialogResult.No
-                    hzn = True
+                    m_답변자동접수 = True
                     qtau(cnn)
-                    hzn = False
+                    m_답변자동접수 = False
                 Case Else
                     CompayBtt(True)
 

@@ -14,9 +14,9 @@ Partial Public Class Desk용지주문관리
     ''' </summary>
     Dim hyx As String
     ''' <summary>
-    ''' hzd holds the time elapsed since hzb and is recomputed on every timer tick.
+    ''' m_경과시간 holds the time elapsed since m_새로고침시각 and is recomputed on every timer tick.
     ''' </summary>
-    Dim hzd As TimeSpan
+    Dim m_경과시간 As TimeSpan
     Dim ibp As String
 
 
@@ -164,7 +164,7 @@ Partial Public Class Desk용지주문관리
 
         ' Any movement restarts the 30-second countdown, so auto-refresh never fires while the
         ' user is moving the mouse over these controls.
-        hzb = Now
+        m_새로고침시각 = Now
 
     End Sub
 
@@ -180,12 +180,12 @@ Partial Public Class Desk용지주문관리
         If so = "전화거는중ⓑ① 555-0100" Then bt더미.Focus()
         ibp = ""
 
-        hzd = Now.Subtract(hzb)
+        m_경과시간 = Now.Subtract(m_새로고침시각)
 
-        ' When 30 seconds have passed, hzb is reset first, so even the early exits below restart
+        ' When 30 seconds have passed, m_새로고침시각 is reset first, so even the early exits below restart
         ' the countdown.
-        If hzd.TotalSeconds >= 30 Then
-            hzb = Now
+        If m_경과시간.TotalSeconds >= 30 Then
+            m_새로고침시각 = Now
             If x절전모드 Then Exit Sub
 
             ' Typing sets this flag in the TextChanged handlers. The first expiry after an edit
@@ -197,20 +197,20 @@ Partial Public Class Desk용지주문관리
                 F자동새로고침()
             End If
 
-            hzb = Now
+            m_새로고침시각 = Now
         End If
 
 
-        ' While auto-refresh is off or 저장보내기 is visible, hzb is pinned to now, so the label stays
+        ' While auto-refresh is off or 저장보내기 is visible, m_새로고침시각 is pinned to now, so the label stays
         ' at 30 and no refresh triggers.
         If ck자동갱신.Visible = False Or ck자동갱신.Checked = False Or bt저장보내기.Visible = True Then
-            hzb = Now
+            m_새로고침시각 = Now
         End If
 
         Dim iR As Integer
         ' The value is converted to Integer with VB rounding: 12.4 seconds idle gives 17.6, which
         ' becomes 18. Negative results leave the label unchanged.
-        iR = 30 - hzd.TotalSeconds
+        iR = 30 - m_경과시간.TotalSeconds
         If iR >= 0 Then ck자동갱신.Text = ToTIME(iR, False)
 
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class Desk용지주문관리
     ''' invoice, paper-approval, exclusion and custom-production flags. Every column is found by its
     ''' header name through m_목록열위치.pos, so this code does not depend on column order. Colour rules run
     ''' in a fixed sequence, and a later rule overwrites an earlier one on the same cell. The method
-    ''' also writes the shared lb질문일자 label and the hzd field, so the last row refreshed decides
+    ''' also writes the shared lb질문일자 label and the m_경과시간 field, so the last row refreshed decides
     ''' their values.
     ''' </summary>
     Private Sub F행갱신(ByVal i As Integer, Optional ByVal isClear As Boolean = False)
@@ -69,9 +69,9 @@ Partial Public Class Desk용지주문관리
         ' only when they differ from D, so entries from the current period show just the short
         ' part.
         fpS.Cells(i, m_목록열위치.pos("질문등록일", True, True)).Text = util.SUBS(iah, 9, 10000000) + util.StrIF(util.drLEFT(iah, 7) = D, "", "(" + util.drLEFT(iah, 7))
-        ' hzd holds the age of the question and feeds the 10-minute rule below. iah must be
+        ' m_경과시간 holds the age of the question and feeds the 10-minute rule below. iah must be
         ' parseable by CDate.
-        hzd = Now.Subtract(CDate(iah))
+        m_경과시간 = Now.Subtract(CDate(iah))
         ' Compares the first 10 characters of iah with dt1 as strings. This orders the dates
         ' correctly only while both share DTOC4's fixed-width format. Older entries are greyed
         ' before the status check, so an old 과제접수중 question is never shown in red.
@@ -79,7 +79,7 @@ Partial Public Class Desk용지주문관리
             fpS.Cells(i, m_목록열위치.pos("질문", True, True)).BackColor = Color.White
             fpS.Cells(i, m_목록열위치.pos("질문", True, True)).ForeColor = Color.LightGray
 
-        ElseIf iap = "과제접수중" And hzd.TotalMinutes >= 10 Then
+        ElseIf iap = "과제접수중" And m_경과시간.TotalMinutes >= 10 Then
             fpS.Cells(i, m_목록열위치.pos("질문", True, True)).BackColor = Color.Red
             fpS.Cells(i, m_목록열위치.pos("질문", True, True)).ForeColor = Color.White
         Else

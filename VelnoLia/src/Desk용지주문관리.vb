@@ -20,11 +20,11 @@ Partial Public Class Desk용지주문관리
     ''' <summary>
     ''' Indexed in step with ibe, so it must hold at least ibe.Count entries.
     ''' </summary>
-    Private ibg As List(Of Integer) '수량
+    Private m_수량목록 As List(Of Integer) '수량
     ''' <summary>
     ''' Indexed in step with ibe, so it must hold at least ibe.Count entries.
     ''' </summary>
-    Private ibh As List(Of Integer) '단가
+    Private m_단가목록 As List(Of Integer) '단가
     ''' <summary>
     ''' Supply amount total; zero means the totals have not been built yet.
     ''' </summary>
@@ -70,10 +70,10 @@ Partial Public Class Desk용지주문관리
 
             For r = 0 To ibe.Count - 1  '한 전표에서 여러 row
                 ' Example: quantity 3 at unit price 1000 adds 3000 to m_공급가합계 and 300 to m_세액합계.
-                m_공급가합계 = m_공급가합계 + ibg(r) * ibh(r)
+                m_공급가합계 = m_공급가합계 + m_수량목록(r) * m_단가목록(r)
                 ' With Option Strict Off, the Integer product times 0.1 is computed as Double and
                 ' then converted to Decimal when added.
-                m_세액합계 = m_세액합계 + ibg(r) * ibh(r) * 0.1
+                m_세액합계 = m_세액합계 + m_수량목록(r) * m_단가목록(r) * 0.1
             Next
 
             If m_공급가합계 = 0 Then
