@@ -121,8 +121,8 @@ Partial Public Class DeskTeltaDex
                         {"적요", ""}}
         esg.fp정의(False, True)
 
-        esi = New fp유틸(fpCopy)
-        esi.spFIELD = {{"No", "", ""}, _
+        su복사 = New fp유틸(fpCopy)
+        su복사.spFIELD = {{"No", "", ""}, _
                        {"거래일자", "", ""}, _
                        {"거래시간", "", ""}, _
                        {"입금금액", config.xxPICGUM, ""}, _
@@ -133,16 +133,16 @@ Partial Public Class DeskTeltaDex
                        {"거래점명", "", ""}, _
                        {"적요", "", ""}}
         ' An empty two-dimensional array gives fpCopy no extended fields.
-        esi.spEXTEND = New String(-1, -1) {}
-        esi.fp정의(False, True)
+        su복사.spEXTEND = New String(-1, -1) {}
+        su복사.fp정의(False, True)
 
-        esh = New fp유틸(fp가수금)
-        ' esh is given the same array references as esg, so fp가수금 has exactly the columns of fp.
+        su가수금 = New fp유틸(fp가수금)
+        ' su가수금 is given the same array references as esg, so fp가수금 has exactly the columns of fp.
         ' The later code indexes both grids with esg.pos and fpS.ColumnCount, and relies on that
         ' match.
-        esh.spFIELD = esg.spFIELD
-        esh.spEXTEND = esg.spEXTEND
-        esh.fp정의(False, True)
+        su가수금.spFIELD = esg.spFIELD
+        su가수금.spEXTEND = esg.spEXTEND
+        su가수금.fp정의(False, True)
         '---------------------------------------------------------------------------------
         fpS.Columns(esg.pos("메모", True, True)).Visible = False
         fp가수금S.Columns(esg.pos("메모", True, True)).Visible = False
@@ -254,35 +254,35 @@ Partial Public Class DeskTeltaDex
     End Sub
 
     ''' <summary>
-    ''' Restores the form geometry and column widths from the config string ese. When the stored
-    ''' value is blank, the default esc is used instead.
+    ''' Restores the form geometry and column widths from the config string s화면설정값. When the stored
+    ''' value is blank, the default s화면설정기본값 is used instead.
     ''' </summary>
     Private Sub lt기본출력()
         '-----------------------------------------------------------------------------------
         '1. 폼의 속성 적용 구간 시작
         '-----------------------------------------------------------------------------------
 
-        ese = util.cfgRead(esd, esc, "")
-        If ese.Trim = "" Then ese = esc
+        s화면설정값 = util.cfgRead(s화면설정키, s화면설정기본값, "")
+        If s화면설정값.Trim = "" Then s화면설정값 = s화면설정기본값
 
 
-        ' Fixed character positions in ese: chars 1-4, 5-8, 9-13 and 14-18 are parsed and passed
+        ' Fixed character positions in s화면설정값: chars 1-4, 5-8, 9-13 and 14-18 are parsed and passed
         ' to F폼조정_독립 in the order 9, 14, 5, 1.
-        Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(ese, 9, 5), True)), CInt(util.drVAL(util.SUBS(ese, 14, 5), True)), CInt(util.drVAL(util.SUBS(ese, 5, 4), True)), CInt(util.drVAL(util.SUBS(ese, 1, 4), True)), False)    '폼 크기및 위치세팅
+        Call MainUt.F폼조정_독립(Me, CInt(util.drVAL(util.SUBS(s화면설정값, 9, 5), True)), CInt(util.drVAL(util.SUBS(s화면설정값, 14, 5), True)), CInt(util.drVAL(util.SUBS(s화면설정값, 5, 4), True)), CInt(util.drVAL(util.SUBS(s화면설정값, 1, 4), True)), False)    '폼 크기및 위치세팅
 
-        ' From char 19 onward, ese holds the column widths, three characters per column. If that
-        ' part is blank, the widths come from the default esc.
-        esf = util.SUBS(ese, 19, 10000000)
-        If esf.Trim.Length = 0 Then esf = util.SUBS(esc, 19, 10000000)
+        ' From char 19 onward, s화면설정값 holds the column widths, three characters per column. If that
+        ' part is blank, the widths come from the default s화면설정기본값.
+        s열너비설정 = util.SUBS(s화면설정값, 19, 10000000)
+        If s열너비설정.Trim.Length = 0 Then s열너비설정 = util.SUBS(s화면설정기본값, 19, 10000000)
 
         For I As Integer = 0 To fpS.Columns.Count - 1
             Dim 속성폭 As Integer
-            속성폭 = CInt(util.drVAL(util.SUBS(esf, ((I * 3) + 1), 3), True))
+            속성폭 = CInt(util.drVAL(util.SUBS(s열너비설정, ((I * 3) + 1), 3), True))
             fpS.Columns(I).Width = IIf(속성폭 <= 0, 30, 속성폭)
             fp가수금S.Columns(I).Width = IIf(속성폭 <= 0, 30, 속성폭)
         Next I
 
-        Dim str셀앵커 As String = util.SUBS(esf, (fpS.Columns.Count * 3) + 1, 10000000)
+        Dim str셀앵커 As String = util.SUBS(s열너비설정, (fpS.Columns.Count * 3) + 1, 10000000)
     End Sub
 
     ''' <summary>

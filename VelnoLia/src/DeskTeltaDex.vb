@@ -123,13 +123,13 @@ Partial Public Class DeskTeltaDex
     Private d시작시간 As Date
     Private d종료시간 As Date
     Private ts시간 As TimeSpan
-    Private esc As String
-    Private esd As String
-    Private ese As String
-    Private esf As String
+    Private s화면설정기본값 As String
+    Private s화면설정키 As String
+    Private s화면설정값 As String
+    Private s열너비설정 As String
     Private su1 As fp유틸
-    Private esh As fp유틸
-    Private esi As fp유틸
+    Private su가수금 As fp유틸
+    Private su복사 As fp유틸
 
     Private b메신저확인여부 As Boolean
     Private b전표입력중복확인 As Boolean
