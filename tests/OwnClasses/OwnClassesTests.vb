@@ -280,8 +280,8 @@ Public Class OwnClassesTests
             Dim t = GetType(Desk용지주문관리)
             t.GetField("ibd", NP).SetValue(f, New COrderMsn With {.V고객코드 = 7, .입금일자 = "240305", .입금일자4자리DOT = "2024.03.05", .dNo = 12})
             t.GetField("ibe", NP).SetValue(f, New List(Of String) From {"A4용지"})
-            t.GetField("ibg", NP).SetValue(f, New List(Of Integer) From {3})
-            t.GetField("ibh", NP).SetValue(f, New List(Of Integer) From {1000})
+            t.GetField("m_수량목록", NP).SetValue(f, New List(Of Integer) From {3})
+            t.GetField("m_단가목록", NP).SetValue(f, New List(Of Integer) From {1000})
             t.GetField("c거래처정보", NP).SetValue(f, New Collection)
             f.write거래처정보("77", CStr(t.GetField("enKTB1001", NP).GetValue(f)))
             ' The program's own OleDb connection (each project compiles the OleDb stand-in into itself).
