@@ -88,14 +88,14 @@ Partial Public Class BugaJib
     ''' Starts every list of the totals sheet (F합계표작성) empty, so a second run does not add to the first.
     ''' </summary>
     Private Sub F합계표초기화()
-        biq = New ArrayList : bir = New ArrayList : bis = New ArrayList : bit = New ArrayList : biu = New ArrayList : biv = New ArrayList : biw = New ArrayList : bix = New ArrayList
-        biy = New ArrayList : biz = New ArrayList : bja = New ArrayList : bjb = New ArrayList : bjc = New ArrayList : bjd = New ArrayList : bje = New ArrayList : bjf = New ArrayList
-        bjg = New ArrayList : bjh = New ArrayList : bji = New ArrayList : bjj = New ArrayList : bjk = New ArrayList : bjl = New ArrayList : bjm = New ArrayList : bjn = New ArrayList
-        bjo = New ArrayList : bjp = New ArrayList : bjq = New ArrayList : bjr = New ArrayList : bjs = New ArrayList : bjt = New ArrayList : bju = New ArrayList : bjv = New ArrayList
-        bjw = New ArrayList : bjx = New ArrayList : bjy = New ArrayList : bjz = New ArrayList : bkb = New ArrayList : bkc = New ArrayList : bkd = New ArrayList : bke = New ArrayList
-        bkf = New ArrayList : bkg = New ArrayList : bkh = New ArrayList : bki = New ArrayList : bkj = New ArrayList : bkk = New ArrayList : bkl = New ArrayList : bkm = New ArrayList
-        bkn = New ArrayList : bko = New ArrayList : bkp = New ArrayList : bkq = New ArrayList : bkr = New ArrayList : bks = New ArrayList : bkt = New ArrayList : bku = New ArrayList
-        bkv = New ArrayList : bkw = New ArrayList : bky = New ArrayList : bkz = New ArrayList : bla = New ArrayList : blc = New ArrayList : bld = New ArrayList
+        수출상호 = New ArrayList : 수출거래월 = New ArrayList : 수출건수 = New ArrayList : bit = New ArrayList : 수출관리코드 = New ArrayList : 수출검색키 = New ArrayList : biw = New ArrayList : 수출소재지 = New ArrayList
+        수출공급가 = New ArrayList : 수출세액 = New ArrayList : 전표상호 = New ArrayList : 전표거래월 = New ArrayList : 전표건수 = New ArrayList : 전표계산서번호 = New ArrayList : 전표관리코드 = New ArrayList : 전표검색키 = New ArrayList
+        전표사업자번호 = New ArrayList : 전표소재지 = New ArrayList : 전표공급가 = New ArrayList : 전표세액 = New ArrayList : 카드대장상호 = New ArrayList : 카드대장거래월 = New ArrayList : 카드대장건수 = New ArrayList : 카드대장계산서번호 = New ArrayList
+        카드대장관리코드 = New ArrayList : 카드대장검색키 = New ArrayList : 카드대장사업자번호 = New ArrayList : 카드대장소재지 = New ArrayList : 카드대장공급가 = New ArrayList : 카드대장세액 = New ArrayList : bju = New ArrayList : bjv = New ArrayList
+        bjw = New ArrayList : bjx = New ArrayList : bjy = New ArrayList : bjz = New ArrayList : bkb = New ArrayList : bkc = New ArrayList : bkd = New ArrayList : 카드상호 = New ArrayList
+        카드거래월 = New ArrayList : 카드건수 = New ArrayList : 카드계산서번호 = New ArrayList : 카드검색키 = New ArrayList : 카드사업자번호 = New ArrayList : 카드소재지 = New ArrayList : 카드공급가 = New ArrayList : 카드세액 = New ArrayList
+        시간외상호 = New ArrayList : 시간외거래월 = New ArrayList : 시간외건수 = New ArrayList : 시간외계산서번호 = New ArrayList : 시간외검색키 = New ArrayList : 시간외사업자번호 = New ArrayList : 시간외소재지 = New ArrayList : 시간외공급가 = New ArrayList
+        시간외세액 = New ArrayList : bkw = New ArrayList : bky = New ArrayList : bkz = New ArrayList : bla = New ArrayList : blc = New ArrayList : bld = New ArrayList
     End Sub
 #End Region
 

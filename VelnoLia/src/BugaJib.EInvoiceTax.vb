@@ -166,7 +166,7 @@ Partial Public Class BugaJib
                     If rd사업번호.Checked Then
                         bd = Convert.ToInt32(util.NullToNum(dr("사업장관리번호")))
                         bi계산서번호 = util.NullToStr(dr("계산서번호"))
-                        blk = bja.IndexOf(CUSRNM)
+                        blk = 전표상호.IndexOf(CUSRNM)
                     ElseIf rd관리코드.Checked Then
                         bd = Convert.ToInt32(util.NullToNum(dr("관리코드")))
                         blk = bht.Find(bd)
@@ -174,7 +174,7 @@ Partial Public Class BugaJib
                             bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                             bi거래월 = util.NullToStr(bht(blk)("거래월")).TrimEnd
                         End If
-                        blk = bjb.IndexOf(bi거래월)
+                        blk = 전표거래월.IndexOf(bi거래월)
                     Else
                         bd = Convert.ToInt32(util.NullToNum(dr("사업장관리번호")))
                         blk = bht.Find(bd)
@@ -182,30 +182,30 @@ Partial Public Class BugaJib
                             bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                             bi거래월 = CUSRNM & bi계산서번호
                         End If
-                        blk = bjf.IndexOf(bi거래월)
+                        blk = 전표검색키.IndexOf(bi거래월)
                     End If
                     '일괄합산처리
                     If blk = -1 Then
-                        bja.Add(CUSRNM)
-                        bjf.Add(bi거래월)
-                        bjb.Add(bi거래월)
-                        bjd.Add(bi계산서번호)
-                        bje.Add(bd)
-                        bjg.Add(util.NullToStr(dr("사업자등록번호")))
-                        bjh.Add(util.NullToStr(dr("소재지(상호)")))
-                        bji.Add(nBuga)
-                        bjj.Add(nBuga매출)
-                        bjc.Add(1)
+                        전표상호.Add(CUSRNM)
+                        전표검색키.Add(bi거래월)
+                        전표거래월.Add(bi거래월)
+                        전표계산서번호.Add(bi계산서번호)
+                        전표관리코드.Add(bd)
+                        전표사업자번호.Add(util.NullToStr(dr("사업자등록번호")))
+                        전표소재지.Add(util.NullToStr(dr("소재지(상호)")))
+                        전표공급가.Add(nBuga)
+                        전표세액.Add(nBuga매출)
+                        전표건수.Add(1)
                     Else
-                        bji(blk) += nBuga
-                        bjj(blk) += nBuga매출
-                        bjc(blk) += 1
+                        전표공급가(blk) += nBuga
+                        전표세액(blk) += nBuga매출
+                        전표건수(blk) += 1
                     End If
                 Else
                     If rd사업번호.Checked Then
                         bd = Convert.ToInt32(util.NullToNum(dr("사업장관리번호")))
                         bi계산서번호 = util.NullToStr(dr("계산서번호"))
-                        blk = biq.IndexOf(CUSRNM)
+                        blk = 수출상호.IndexOf(CUSRNM)
                     ElseIf rd관리코드.Checked Then
                         bd = Convert.ToInt32(util.NullToNum(dr("관리코드")))
                         blk = bht.Find(bd)
@@ -213,7 +213,7 @@ Partial Public Class BugaJib
                             bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                             bi거래월 = util.NullToStr(bht(blk)("거래월")).TrimEnd
                         End If
-                        blk = biv.IndexOf(bi거래월)
+                        blk = 수출검색키.IndexOf(bi거래월)
                     Else
                         bd = Convert.ToInt32(util.NullToNum(dr("관리코드")))
                         blk = bht.Find(bd)
@@ -221,30 +221,30 @@ Partial Public Class BugaJib
                             bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                             bi거래월 = CUSRNM & bi계산서번호
                         End If
-                        blk = biv.IndexOf(bi거래월)
+                        blk = 수출검색키.IndexOf(bi거래월)
                     End If
                     '일괄합산처리
                     If blk = -1 Then
-                        biq.Add(CUSRNM)
-                        biv.Add(bi거래월)
-                        bir.Add(bi거래월)
+                        수출상호.Add(CUSRNM)
+                        수출검색키.Add(bi거래월)
+                        수출거래월.Add(bi거래월)
                         bit.Add(bi계산서번호)
-                        biu.Add(bd)
+                        수출관리코드.Add(bd)
                         biw.Add(util.NullToStr(dr("사업자등록번호")))
-                        bix.Add(util.NullToStr(dr("소재지(상호)")))
-                        biy.Add(nBuga)
-                        biz.Add(nBuga매출)
-                        bis.Add(1)
+                        수출소재지.Add(util.NullToStr(dr("소재지(상호)")))
+                        수출공급가.Add(nBuga)
+                        수출세액.Add(nBuga매출)
+                        수출건수.Add(1)
                     Else
-                        biy(blk) += nBuga
-                        biz(blk) += nBuga매출
-                        bis(blk) += 1
+                        수출공급가(blk) += nBuga
+                        수출세액(blk) += nBuga매출
+                        수출건수(blk) += 1
                     End If
                 End If
             ElseIf bma And (CD = "코드1" Or CD = "코드2") Then
                 If rd사업번호.Checked Then
                     bi계산서번호 = util.NullToStr(dr("계산서번호"))
-                    blk = bkn.IndexOf(CUSRNM)
+                    blk = 시간외상호.IndexOf(CUSRNM)
                 ElseIf rd관리코드.Checked Then
                     bd = Convert.ToInt32(util.NullToNum(dr("관리코드")))
                     blk = bht.Find(bd)
@@ -252,7 +252,7 @@ Partial Public Class BugaJib
                         bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                         bi거래월 = util.NullToStr(bht(blk)("거래월")).TrimEnd
                     End If
-                    blk = bkr.IndexOf(bi거래월)
+                    blk = 시간외검색키.IndexOf(bi거래월)
                 Else
                     bd = Convert.ToInt32(util.NullToNum(dr("사업장관리번호")))
                     blk = bht.Find(bd)
@@ -260,28 +260,28 @@ Partial Public Class BugaJib
                         bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                         bi거래월 = CUSRNM & bi계산서번호
                     End If
-                    blk = bkr.IndexOf(bi거래월)
+                    blk = 시간외검색키.IndexOf(bi거래월)
                 End If
                 '일괄합산처리
                 If blk = -1 Then
-                    bkn.Add(CUSRNM)
-                    bkr.Add(bi거래월)
-                    bko.Add(bi거래월)
-                    bkq.Add(bi계산서번호)
-                    bks.Add(util.NullToStr(dr("사업자등록번호")))
-                    bkt.Add(util.NullToStr(dr("소재지(상호)")))
-                    bku.Add(nBuga)
-                    bkv.Add(nBuga매출)
-                    bkp.Add(1)
+                    시간외상호.Add(CUSRNM)
+                    시간외검색키.Add(bi거래월)
+                    시간외거래월.Add(bi거래월)
+                    시간외계산서번호.Add(bi계산서번호)
+                    시간외사업자번호.Add(util.NullToStr(dr("사업자등록번호")))
+                    시간외소재지.Add(util.NullToStr(dr("소재지(상호)")))
+                    시간외공급가.Add(nBuga)
+                    시간외세액.Add(nBuga매출)
+                    시간외건수.Add(1)
                 Else
-                    bku(blk) += nBuga
-                    bkv(blk) += nBuga매출
-                    bkp(blk) += 1
+                    시간외공급가(blk) += nBuga
+                    시간외세액(blk) += nBuga매출
+                    시간외건수(blk) += 1
                 End If
             Else
                 If rd사업번호.Checked Then
                     bi계산서번호 = util.NullToStr(dr("계산서번호"))
-                    blk = bke.IndexOf(CUSRNM)
+                    blk = 카드상호.IndexOf(CUSRNM)
                 ElseIf rd관리코드.Checked Then
                     bd = Convert.ToInt32(util.NullToNum(dr("관리코드")))
                     blk = bht.Find(bd)
@@ -289,7 +289,7 @@ Partial Public Class BugaJib
                         bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                         bi거래월 = util.NullToStr(bht(blk)("거래월")).TrimEnd
                     End If
-                    blk = bki.IndexOf(bi거래월)
+                    blk = 카드검색키.IndexOf(bi거래월)
                 Else
                     bd = Convert.ToInt32(util.NullToNum(dr("사업장관리번호")))
                     blk = bht.Find(bd)
@@ -297,23 +297,23 @@ Partial Public Class BugaJib
                         bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                         bi거래월 = CUSRNM & bi계산서번호
                     End If
-                    blk = bki.IndexOf(bi거래월)
+                    blk = 카드검색키.IndexOf(bi거래월)
                 End If
                 '일괄합산처리
                 If blk = -1 Then
-                    bke.Add(CUSRNM)
-                    bki.Add(bi거래월)
-                    bkf.Add(bi거래월)
-                    bkh.Add(bi계산서번호)
-                    bkj.Add(util.NullToStr(dr("사업자등록번호")))
-                    bkk.Add(util.NullToStr(dr("소재지(상호)")))
-                    bkl.Add(nBuga)
-                    bkm.Add(nBuga매출)
-                    bkg.Add(1)
+                    카드상호.Add(CUSRNM)
+                    카드검색키.Add(bi거래월)
+                    카드거래월.Add(bi거래월)
+                    카드계산서번호.Add(bi계산서번호)
+                    카드사업자번호.Add(util.NullToStr(dr("사업자등록번호")))
+                    카드소재지.Add(util.NullToStr(dr("소재지(상호)")))
+                    카드공급가.Add(nBuga)
+                    카드세액.Add(nBuga매출)
+                    카드건수.Add(1)
                 Else
-                    bkl(blk) += nBuga
-                    bkm(blk) += nBuga매출
-                    bkg(blk) += 1
+                    카드공급가(blk) += nBuga
+                    카드세액(blk) += nBuga매출
+                    카드건수(blk) += 1
                 End If
 
             End If
@@ -402,39 +402,39 @@ Partial Public Class BugaJib
                 End If
 
                 If rd사업번호.Checked Then
-                    blk = bjk.IndexOf(CUSRNM)
+                    blk = 카드대장상호.IndexOf(CUSRNM)
                 ElseIf rd관리코드.Checked Then
                     blk = bht.Find(bd)
                     If blk > -1 Then
                         bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                         bi거래월 = util.NullToStr(bht(blk)("거래월")).TrimEnd
                     End If
-                    blk = bjl.IndexOf(bi거래월)
+                    blk = 카드대장거래월.IndexOf(bi거래월)
                 Else
                     blk = bht.Find(bd)
                     If blk > -1 Then
                         bi계산서번호 = util.NullToStr(bht(blk)("계산서번호"))
                         bi거래월 = CUSRNM & bi계산서번호
                     End If
-                    blk = bjp.IndexOf(bi거래월)
+                    blk = 카드대장검색키.IndexOf(bi거래월)
                 End If
                 '일괄합산처리
                 If blk = -1 Then
-                    bjk.Add(CUSRNM)
-                    bjp.Add(bi거래월)
-                    bjl.Add(bi거래월)
-                    bjn.Add(bi계산서번호)
-                    bjo.Add(bd)
-                    bjq.Add(util.NullToStr(dr("사업자등록번호")))
-                    bjr.Add(util.NullToStr(dr("소재지(상호)")))
-                    bjs.Add(nBuga)
+                    카드대장상호.Add(CUSRNM)
+                    카드대장검색키.Add(bi거래월)
+                    카드대장거래월.Add(bi거래월)
+                    카드대장계산서번호.Add(bi계산서번호)
+                    카드대장관리코드.Add(bd)
+                    카드대장사업자번호.Add(util.NullToStr(dr("사업자등록번호")))
+                    카드대장소재지.Add(util.NullToStr(dr("소재지(상호)")))
+                    카드대장공급가.Add(nBuga)
 
-                    bjt.Add(nBuga매출)
-                    bjm.Add(1)
+                    카드대장세액.Add(nBuga매출)
+                    카드대장건수.Add(1)
                 Else
-                    bjs(blk) += nBuga
-                    bjt(blk) += nBuga매출
-                    bjm(blk) += 1
+                    카드대장공급가(blk) += nBuga
+                    카드대장세액(blk) += nBuga매출
+                    카드대장건수(blk) += 1
                 End If
 
                 dr = Nothing
@@ -446,30 +446,30 @@ Partial Public Class BugaJib
 
         lb상태.Text = "검색대체..."
 
-        PBar1.Maximum = bis.Count + bkg.Count
+        PBar1.Maximum = 수출건수.Count + 카드건수.Count
 
         blw = 0
 
         Dim bi2 As Integer
 
-        For bi2 = 0 To bis.Count - 1
+        For bi2 = 0 To 수출건수.Count - 1
 
             blw = blw + 1
 
 
-            bid += util.ROUND(CDec(biy(bi2)), 0)
-            bic += util.ROUND(CDec(biz(bi2)), 0)
-            bie += bis(bi2)
+            수출공급가합계 += util.ROUND(CDec(수출공급가(bi2)), 0)
+            수출세액합계 += util.ROUND(CDec(수출세액(bi2)), 0)
+            수출건수합계 += 수출건수(bi2)
         Next
 
-        For bi2 = 0 To bkg.Count - 1
+        For bi2 = 0 To 카드건수.Count - 1
 
             blw = blw + 1
 
 
-            big += util.ROUND(CDec(bkl(bi2)), 0)
-            bif += util.ROUND(CDec(bkm(bi2)), 0)
-            bih += bkg(bi2)
+            카드공급가합계 += util.ROUND(CDec(카드공급가(bi2)), 0)
+            카드세액합계 += util.ROUND(CDec(카드세액(bi2)), 0)
+            bih += 카드건수(bi2)
         Next
 
     End Sub

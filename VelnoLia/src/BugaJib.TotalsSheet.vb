@@ -7,8 +7,8 @@ Partial Public Class BugaJib
     Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Fills two print forms with VAT invoice rows for the period from dt1 to dt2, then prints
-    ''' them. blp takes the bja and bkn rows, and blo takes the biq export rows and the bke card
-    ''' rows. When enabled, ledger rows from bju, bkw and bjk are merged into blo. Each one looks up
+    ''' them. blp takes the 전표상호 and 시간외상호 rows, and blo takes the 수출상호 export rows and the 카드상호 card
+    ''' rows. When enabled, ledger rows from bju, bkw and 카드대장상호 are merged into blo. Each one looks up
     ''' its key in blo's seq column, then either overwrites that row's amounts or appends a new row.
     ''' Every blo row then gets a balance and a registration number stripped of separators, and blo
     ''' is sorted. When blz is False, blo alone is printed as a totals sheet; otherwise both forms
@@ -78,10 +78,10 @@ Partial Public Class BugaJib
         ' blw is the running progress count, and every loop below adds one per entry. The maximum
         ' must therefore count each list once for every loop that walks it.
         blw = 0
-        PBar1.Maximum = bja.Count
-        PBar1.Maximum += bkn.Count
-        PBar1.Maximum += biq.Count
-        PBar1.Maximum += bke.Count
+        PBar1.Maximum = 전표상호.Count
+        PBar1.Maximum += 시간외상호.Count
+        PBar1.Maximum += 수출상호.Count
+        PBar1.Maximum += 카드상호.Count
         If blz = False Or (rd매입.Checked = True And ck전표포함.Checked = True) Then
             ' bju and bkw are each walked twice in the block at the ledger step, once to update
             ' and once to append, so they are counted double. The condition matches that block
@@ -91,80 +91,80 @@ Partial Public Class BugaJib
         End If
         If blz = False Then
             If ck카드대장연동.Checked = True Then
-                ' bjk is likewise walked twice, and only under the same condition as the
+                ' 카드대장상호 is likewise walked twice, and only under the same condition as the
                 ' card-ledger block.
-                PBar1.Maximum += bjk.Count * 2
+                PBar1.Maximum += 카드대장상호.Count * 2
             End If
         End If
 
         lb상태.Text = "전표데이타 출력중...!!!!"
-        ' Setting RowCount clears the grid to exactly bja.Count rows, so the bja lists are
+        ' Setting RowCount clears the grid to exactly 전표상호.Count rows, so the 전표상호 lists are
         ' expected to share one length. The off-hours rows are then appended after them.
-        blp.fpS.RowCount = bja.Count
-        For i As Integer = 0 To bja.Count - 1
+        blp.fpS.RowCount = 전표상호.Count
+        For i As Integer = 0 To 전표상호.Count - 1
             blw += 1
-            blp.fpS.Cells(i, blp.pos("SALE_DATE", True)).Text = bjd(i)
-            blp.fpS.Cells(i, blp.pos("seq", True)).Text = bja(i)
-            blp.fpS.Cells(i, blp.pos("주민번호", True)).Text = bje(i)
-            blp.fpS.Cells(i, blp.pos("거래처명", True)).Text = bjb(i)
-            blp.fpS.Cells(i, blp.pos("품명", True)).Text = bjg(i)
-            blp.fpS.Cells(i, blp.pos("수량", True)).Text = bjh(i)
+            blp.fpS.Cells(i, blp.pos("SALE_DATE", True)).Text = 전표계산서번호(i)
+            blp.fpS.Cells(i, blp.pos("seq", True)).Text = 전표상호(i)
+            blp.fpS.Cells(i, blp.pos("주민번호", True)).Text = 전표관리코드(i)
+            blp.fpS.Cells(i, blp.pos("거래처명", True)).Text = 전표거래월(i)
+            blp.fpS.Cells(i, blp.pos("품명", True)).Text = 전표사업자번호(i)
+            blp.fpS.Cells(i, blp.pos("수량", True)).Text = 전표소재지(i)
             ' Amounts are stored as formatted text. Later steps that need numbers read them back
             ' with drVAL.
-            blp.fpS.Cells(i, blp.pos("단가", True)).Text = util.TRA(bjc(i), "0", "000,000,000,000,000", -1, -1)
-            blp.fpS.Cells(i, blp.pos("공급가", True)).Text = util.TRG(bji(i), xxPICGUM, "^^^,^^^,^^^,^^^")
-            blp.fpS.Cells(i, blp.pos("세액", True)).Text = util.TRG(bjj(i), xxPICGUM, "^^^,^^^,^^^,^^^")
-            blp.fpS.Cells(i, blp.pos("합계", True)).Text = util.TRG(bji(i) + bjj(i), xxPICGUM, "^^^,^^^,^^^,^^^")
+            blp.fpS.Cells(i, blp.pos("단가", True)).Text = util.TRA(전표건수(i), "0", "000,000,000,000,000", -1, -1)
+            blp.fpS.Cells(i, blp.pos("공급가", True)).Text = util.TRG(전표공급가(i), xxPICGUM, "^^^,^^^,^^^,^^^")
+            blp.fpS.Cells(i, blp.pos("세액", True)).Text = util.TRG(전표세액(i), xxPICGUM, "^^^,^^^,^^^,^^^")
+            blp.fpS.Cells(i, blp.pos("합계", True)).Text = util.TRG(전표공급가(i) + 전표세액(i), xxPICGUM, "^^^,^^^,^^^,^^^")
         Next
 
         lb상태.Text = "시간외계산서 출력중...!!!!"
-        For i As Integer = 0 To bkn.Count - 1
+        For i As Integer = 0 To 시간외상호.Count - 1
             blw += 1
             blp.fpS.RowCount += 1
             Dim drow As Integer = blp.fpS.RowCount - 1
-            blp.fpS.Cells(drow, blp.pos("SALE_DATE", True)).Text = bkq(i)
-            blp.fpS.Cells(drow, blp.pos("seq", True)).Text = bkn(i)
-            blp.fpS.Cells(drow, blp.pos("주민번호", True)).Text = bko(i)
-            blp.fpS.Cells(drow, blp.pos("거래처명", True)).Text = bks(i)
-            blp.fpS.Cells(drow, blp.pos("품명", True)).Text = bkt(i)
-            blp.fpS.Cells(drow, blp.pos("단가", True)).Text = util.TRA(bkp(i), "0", "000,000,000,000,000", -1, -1)
-            blp.fpS.Cells(drow, blp.pos("공급가", True)).Text = util.TRG(bku(i), xxPICGUM, "^^^,^^^,^^^,^^^")
-            blp.fpS.Cells(drow, blp.pos("세액", True)).Text = util.TRG(bkv(i), xxPICGUM, "^^^,^^^,^^^,^^^")
-            blp.fpS.Cells(drow, blp.pos("합계", True)).Text = util.TRG(bku(i) + bkv(i), xxPICGUM, "^^^,^^^,^^^,^^^")
+            blp.fpS.Cells(drow, blp.pos("SALE_DATE", True)).Text = 시간외계산서번호(i)
+            blp.fpS.Cells(drow, blp.pos("seq", True)).Text = 시간외상호(i)
+            blp.fpS.Cells(drow, blp.pos("주민번호", True)).Text = 시간외거래월(i)
+            blp.fpS.Cells(drow, blp.pos("거래처명", True)).Text = 시간외사업자번호(i)
+            blp.fpS.Cells(drow, blp.pos("품명", True)).Text = 시간외소재지(i)
+            blp.fpS.Cells(drow, blp.pos("단가", True)).Text = util.TRA(시간외건수(i), "0", "000,000,000,000,000", -1, -1)
+            blp.fpS.Cells(drow, blp.pos("공급가", True)).Text = util.TRG(시간외공급가(i), xxPICGUM, "^^^,^^^,^^^,^^^")
+            blp.fpS.Cells(drow, blp.pos("세액", True)).Text = util.TRG(시간외세액(i), xxPICGUM, "^^^,^^^,^^^,^^^")
+            blp.fpS.Cells(drow, blp.pos("합계", True)).Text = util.TRG(시간외공급가(i) + 시간외세액(i), xxPICGUM, "^^^,^^^,^^^,^^^")
         Next
 
         lb상태.Text = "수출분 출력중...!!!!"
         ' blo starts with one row per export entry. Card rows follow at the end, so exports come
         ' first until the sort.
-        blo.fpS.RowCount = biq.Count
-        For i As Integer = 0 To biq.Count - 1
+        blo.fpS.RowCount = 수출상호.Count
+        For i As Integer = 0 To 수출상호.Count - 1
             blw += 1
             blo.fpS.Cells(i, blo.pos("guk", True)).Text = bit(i)
-            blo.fpS.Cells(i, blo.pos("saupja", True)).Text = biq(i)
-            blo.fpS.Cells(i, blo.pos("ssn", True)).Text = biu(i)
-            blo.fpS.Cells(i, blo.pos("name", True)).Text = bir(i)
+            blo.fpS.Cells(i, blo.pos("saupja", True)).Text = 수출상호(i)
+            blo.fpS.Cells(i, blo.pos("ssn", True)).Text = 수출관리코드(i)
+            blo.fpS.Cells(i, blo.pos("name", True)).Text = 수출거래월(i)
             blo.fpS.Cells(i, blo.pos("goum", True)).Text = biw(i)
-            blo.fpS.Cells(i, blo.pos("unit", True)).Text = bix(i)
-            blo.fpS.Cells(i, blo.pos("price", True)).Text = util.TRA(bis(i), "0", "0,000,000,000,000,000", -1, -1)
-            blo.fpS.Cells(i, blo.pos("sup_amt", True)).Text = util.TRG(biy(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-            blo.fpS.Cells(i, blo.pos("tax_amt", True)).Text = util.TRG(biz(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-            blo.fpS.Cells(i, blo.pos("total", True)).Text = util.TRG(biy(i) + biz(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+            blo.fpS.Cells(i, blo.pos("unit", True)).Text = 수출소재지(i)
+            blo.fpS.Cells(i, blo.pos("price", True)).Text = util.TRA(수출건수(i), "0", "0,000,000,000,000,000", -1, -1)
+            blo.fpS.Cells(i, blo.pos("sup_amt", True)).Text = util.TRG(수출공급가(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+            blo.fpS.Cells(i, blo.pos("tax_amt", True)).Text = util.TRG(수출세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+            blo.fpS.Cells(i, blo.pos("total", True)).Text = util.TRG(수출공급가(i) + 수출세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
         Next
 
         lb상태.Text = "카드분 "
-        For i As Integer = 0 To bke.Count - 1
+        For i As Integer = 0 To 카드상호.Count - 1
             blw += 1
             blo.fpS.RowCount += 1
             Dim drow As Integer = blo.fpS.RowCount - 1
-            blo.fpS.Cells(drow, blo.pos("yyyymmdd", True)).Text = bkh(i)
-            blo.fpS.Cells(drow, blo.pos("saupja", True)).Text = bke(i)
-            blo.fpS.Cells(drow, blo.pos("name", True)).Text = bkf(i)
-            blo.fpS.Cells(drow, blo.pos("ssn", True)).Text = bkj(i)
-            blo.fpS.Cells(drow, blo.pos("guk", True)).Text = bkk(i)
-            blo.fpS.Cells(drow, blo.pos("price", True)).Text = util.TRA(bkg(i), "0", "0,000,000,000,000,000", -1, -1)
-            blo.fpS.Cells(drow, blo.pos("sup_amt", True)).Text = util.TRG(bkl(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-            blo.fpS.Cells(drow, blo.pos("tax_amt", True)).Text = util.TRG(bkm(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-            blo.fpS.Cells(drow, blo.pos("total", True)).Text = util.TRG(bkl(i) + bkm(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+            blo.fpS.Cells(drow, blo.pos("yyyymmdd", True)).Text = 카드계산서번호(i)
+            blo.fpS.Cells(drow, blo.pos("saupja", True)).Text = 카드상호(i)
+            blo.fpS.Cells(drow, blo.pos("name", True)).Text = 카드거래월(i)
+            blo.fpS.Cells(drow, blo.pos("ssn", True)).Text = 카드사업자번호(i)
+            blo.fpS.Cells(drow, blo.pos("guk", True)).Text = 카드소재지(i)
+            blo.fpS.Cells(drow, blo.pos("price", True)).Text = util.TRA(카드건수(i), "0", "0,000,000,000,000,000", -1, -1)
+            blo.fpS.Cells(drow, blo.pos("sup_amt", True)).Text = util.TRG(카드공급가(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+            blo.fpS.Cells(drow, blo.pos("tax_amt", True)).Text = util.TRG(카드세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+            blo.fpS.Cells(drow, blo.pos("total", True)).Text = util.TRG(카드공급가(i) + 카드세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
 
         Next
 
@@ -287,48 +287,48 @@ Partial Public Class BugaJib
             lb상태.Text = "카드대장 출력중...!!!!"
 
             Dim r As Integer
-            For i As Integer = 0 To bjk.Count - 1
+            For i As Integer = 0 To 카드대장상호.Count - 1
                 blw += 1
-                ' bjk(i) is both the card-number column value and, in the default mode, the lookup
-                ' key. When it is empty, bjo(i) is used instead.
-                If bjk(i) = "" OrElse rd거래코드.Checked Then
-                    r = util.FSCAN(blo.fp, CStr(bjo(i)), blo.pos("seq", True), False, 0)
+                ' 카드대장상호(i) is both the card-number column value and, in the default mode, the lookup
+                ' key. When it is empty, 카드대장관리코드(i) is used instead.
+                If 카드대장상호(i) = "" OrElse rd거래코드.Checked Then
+                    r = util.FSCAN(blo.fp, CStr(카드대장관리코드(i)), blo.pos("seq", True), False, 0)
                 ElseIf rd관리코드.Checked Then
-                    r = util.FSCAN(blo.fp, CStr(bjl(i)), blo.pos("seq", True), False, 0)
+                    r = util.FSCAN(blo.fp, CStr(카드대장거래월(i)), blo.pos("seq", True), False, 0)
                 Else
-                    r = util.FSCAN(blo.fp, CStr(bjk(i)), blo.pos("seq", True), False, 0)
+                    r = util.FSCAN(blo.fp, CStr(카드대장상호(i)), blo.pos("seq", True), False, 0)
                 End If
 
                 If r > -1 Then
-                    blo.fpS.Cells(r, blo.pos("sup_amt", True)).Text = util.TRG(bjs(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-                    blo.fpS.Cells(r, blo.pos("tax_amt", True)).Text = util.TRG(bjt(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-                    blo.fpS.Cells(r, blo.pos("total", True)).Text = util.TRG(bjs(i) + bjt(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+                    blo.fpS.Cells(r, blo.pos("sup_amt", True)).Text = util.TRG(카드대장공급가(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+                    blo.fpS.Cells(r, blo.pos("tax_amt", True)).Text = util.TRG(카드대장세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+                    blo.fpS.Cells(r, blo.pos("total", True)).Text = util.TRG(카드대장공급가(i) + 카드대장세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
                 End If
             Next
 
-            For i As Integer = 0 To bjk.Count - 1
+            For i As Integer = 0 To 카드대장상호.Count - 1
                 blw += 1
-                If bjk(i) = "" OrElse rd거래코드.Checked Then
-                    r = util.FSCAN(blo.fp, CStr(bjo(i)), blo.pos("seq", True), False, 0)
+                If 카드대장상호(i) = "" OrElse rd거래코드.Checked Then
+                    r = util.FSCAN(blo.fp, CStr(카드대장관리코드(i)), blo.pos("seq", True), False, 0)
                 ElseIf rd관리코드.Checked Then
-                    r = util.FSCAN(blo.fp, CStr(bjl(i)), blo.pos("seq", True), False, 0)
+                    r = util.FSCAN(blo.fp, CStr(카드대장거래월(i)), blo.pos("seq", True), False, 0)
                 Else
-                    r = util.FSCAN(blo.fp, CStr(bjk(i)), blo.pos("seq", True), False, 0)
+                    r = util.FSCAN(blo.fp, CStr(카드대장상호(i)), blo.pos("seq", True), False, 0)
                 End If
 
                 If r = -1 Then
                     blo.fpS.RowCount += 1
                     r = blo.fpS.RowCount - 1
-                    blo.fpS.Cells(r, blo.pos("price", True)).Text = util.TRA(bjm(i), "0", "000,000,000,000,000", -1, -1)
-                    blo.fpS.Cells(r, blo.pos("name", True)).Text = bjn(i)
-                    blo.fpS.Cells(r, blo.pos("seq", True)).Text = bjo(i)
-                    blo.fpS.Cells(r, blo.pos("saupja", True)).Text = bjl(i)
-                    blo.fpS.Cells(r, blo.pos("CARD_NO", True)).Text = bjk(i)
-                    blo.fpS.Cells(r, blo.pos("ctype", True)).Text = bjq(i)
-                    blo.fpS.Cells(r, blo.pos("CDNAME3", True)).Text = bjr(i)
-                    blo.fpS.Cells(r, blo.pos("sup_amt", True)).Text = util.TRG(bjs(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-                    blo.fpS.Cells(r, blo.pos("tax_amt", True)).Text = util.TRG(bjt(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
-                    blo.fpS.Cells(r, blo.pos("total", True)).Text = util.TRG(bjs(i) + bjt(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+                    blo.fpS.Cells(r, blo.pos("price", True)).Text = util.TRA(카드대장건수(i), "0", "000,000,000,000,000", -1, -1)
+                    blo.fpS.Cells(r, blo.pos("name", True)).Text = 카드대장계산서번호(i)
+                    blo.fpS.Cells(r, blo.pos("seq", True)).Text = 카드대장관리코드(i)
+                    blo.fpS.Cells(r, blo.pos("saupja", True)).Text = 카드대장거래월(i)
+                    blo.fpS.Cells(r, blo.pos("CARD_NO", True)).Text = 카드대장상호(i)
+                    blo.fpS.Cells(r, blo.pos("ctype", True)).Text = 카드대장사업자번호(i)
+                    blo.fpS.Cells(r, blo.pos("CDNAME3", True)).Text = 카드대장소재지(i)
+                    blo.fpS.Cells(r, blo.pos("sup_amt", True)).Text = util.TRG(카드대장공급가(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+                    blo.fpS.Cells(r, blo.pos("tax_amt", True)).Text = util.TRG(카드대장세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
+                    blo.fpS.Cells(r, blo.pos("total", True)).Text = util.TRG(카드대장공급가(i) + 카드대장세액(i), xxPICGUM, "^,^^^,^^^,^^^,^^^")
                 End If
             Next
 

@@ -106,11 +106,11 @@ Partial Public Class BugaJib
     ''' so their values carry over between runs on the same form instance unless they are reset to
     ''' zero first.
     ''' </summary>
-    Dim bic As Decimal
-    Dim bid As Decimal
-    Dim bie As Decimal
-    Dim bif As Decimal
-    Dim big As Decimal
+    Dim 수출세액합계 As Decimal
+    Dim 수출공급가합계 As Decimal
+    Dim 수출건수합계 As Decimal
+    Dim 카드세액합계 As Decimal
+    Dim 카드공급가합계 As Decimal
     Dim bih As Decimal
     Dim f5 As Decimal
     Dim f6 As Decimal
@@ -128,36 +128,36 @@ Partial Public Class BugaJib
     ''' Each list is Nothing until it is created with New. An ArrayList stores Object, so numbers
     ''' are boxed when added and must be cast back when read.
     ''' </summary>
-    Private biq As ArrayList
-    Private bir As ArrayList
-    Private bis As ArrayList
+    Private 수출상호 As ArrayList
+    Private 수출거래월 As ArrayList
+    Private 수출건수 As ArrayList
     Private bit As ArrayList
-    Private biu As ArrayList
-    Private biv As ArrayList
+    Private 수출관리코드 As ArrayList
+    Private 수출검색키 As ArrayList
     Private biw As ArrayList
-    Private bix As ArrayList
-    Private biy As ArrayList
-    Private biz As ArrayList
-    Private bja As ArrayList
-    Private bjb As ArrayList
-    Private bjc As ArrayList
-    Private bjd As ArrayList
-    Private bje As ArrayList
-    Private bjf As ArrayList
-    Private bjg As ArrayList
-    Private bjh As ArrayList
-    Private bji As ArrayList
-    Private bjj As ArrayList
-    Private bjk As ArrayList
-    Private bjl As ArrayList
-    Private bjm As ArrayList
-    Private bjn As ArrayList
-    Private bjo As ArrayList
-    Private bjp As ArrayList
-    Private bjq As ArrayList
-    Private bjr As ArrayList
-    Private bjs As ArrayList
-    Private bjt As ArrayList
+    Private 수출소재지 As ArrayList
+    Private 수출공급가 As ArrayList
+    Private 수출세액 As ArrayList
+    Private 전표상호 As ArrayList
+    Private 전표거래월 As ArrayList
+    Private 전표건수 As ArrayList
+    Private 전표계산서번호 As ArrayList
+    Private 전표관리코드 As ArrayList
+    Private 전표검색키 As ArrayList
+    Private 전표사업자번호 As ArrayList
+    Private 전표소재지 As ArrayList
+    Private 전표공급가 As ArrayList
+    Private 전표세액 As ArrayList
+    Private 카드대장상호 As ArrayList
+    Private 카드대장거래월 As ArrayList
+    Private 카드대장건수 As ArrayList
+    Private 카드대장계산서번호 As ArrayList
+    Private 카드대장관리코드 As ArrayList
+    Private 카드대장검색키 As ArrayList
+    Private 카드대장사업자번호 As ArrayList
+    Private 카드대장소재지 As ArrayList
+    Private 카드대장공급가 As ArrayList
+    Private 카드대장세액 As ArrayList
     Private bju As ArrayList
     Private bjv As ArrayList
     Private bjw As ArrayList
@@ -168,24 +168,24 @@ Partial Public Class BugaJib
     Private bkb As ArrayList
     Private bkc As ArrayList
     Private bkd As ArrayList
-    Private bke As ArrayList
-    Private bkf As ArrayList
-    Private bkg As ArrayList
-    Private bkh As ArrayList
-    Private bki As ArrayList
-    Private bkj As ArrayList
-    Private bkk As ArrayList
-    Private bkl As ArrayList
-    Private bkm As ArrayList
-    Private bkn As ArrayList
-    Private bko As ArrayList
-    Private bkp As ArrayList
-    Private bkq As ArrayList
-    Private bkr As ArrayList
-    Private bks As ArrayList
-    Private bkt As ArrayList
-    Private bku As ArrayList
-    Private bkv As ArrayList
+    Private 카드상호 As ArrayList
+    Private 카드거래월 As ArrayList
+    Private 카드건수 As ArrayList
+    Private 카드계산서번호 As ArrayList
+    Private 카드검색키 As ArrayList
+    Private 카드사업자번호 As ArrayList
+    Private 카드소재지 As ArrayList
+    Private 카드공급가 As ArrayList
+    Private 카드세액 As ArrayList
+    Private 시간외상호 As ArrayList
+    Private 시간외거래월 As ArrayList
+    Private 시간외건수 As ArrayList
+    Private 시간외계산서번호 As ArrayList
+    Private 시간외검색키 As ArrayList
+    Private 시간외사업자번호 As ArrayList
+    Private 시간외소재지 As ArrayList
+    Private 시간외공급가 As ArrayList
+    Private 시간외세액 As ArrayList
     Private bkw As ArrayList
     Private list60 As ArrayList
     Private bky As ArrayList
