@@ -6,18 +6,18 @@ Partial Public Class CHUNGU
         InitializeComponent()
     End Sub
 
-    ' 출력_양식 (CHUNGU.Print): the yearly rows read into bym and viewed through byo, the year range bys
-    ' to byt, the merged item lines bzg to bzn, and the fields of the row being read.
-    Private bym As DataTable
-    Private byo As DataView
-    Private bys, byt, bzu As Integer
-    Private byz, bza, bzc, bze, bzz As Decimal
-    Private bzg(), bzh(), bzi(), bzj() As Decimal
-    Private bzk(), bzl(), bzm(), bzn() As String
-    Private bzt, cbg As String
-    Private cab, cac, cad, cae, caf, cag, cah As Integer
-    Private caj, cak, cal, cam, can As Decimal
-    Private cao, cap As String
+    ' 출력_양식 (CHUNGU.Print): the yearly rows read into 거래내역표 and viewed through 거래내역뷰, the year range bys
+    ' to byt, the merged item lines 병합단가 to bzn, and the fields of the row being read.
+    Private 거래내역표 As DataTable
+    Private 거래내역뷰 As DataView
+    Private bys, byt, 양식번호 As Integer
+    Private byz, 기말미수액, bzc, bze, 기간후입금액 As Decimal
+    Private 병합단가(), 병합판매단가(), 병합수량(), 병합금액() As Decimal
+    Private 병합키(), 병합품명(), 병합비고(), bzn() As String
+    Private 인쇄팩스번호, 출력제목 As String
+    Private cab, 행루틴구분, 행비고번호, 행상품코드, 행거래순번, 행판매거래처, 행매입거래처 As Integer
+    Private 행단가, 행판매단가, 행수량, 행금액, can As Decimal
+    Private 행거래일자, 행규격 As String
     Private cbq As DataTable
 
     ' F표준간결 (CHUNGU.Compact): the statement rows read into dt청구 and the totals taken from them.

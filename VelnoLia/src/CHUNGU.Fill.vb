@@ -6,7 +6,7 @@ Partial Public Class CHUNGU
 	''' <summary>
 	''' Returns False without filling anything when the saved column layout fails CHK_FORM, and
 	''' False when any year's query throws. Otherwise it fills one spreadsheet row per row passing
-	''' the last row filter and returns True, with the byv…bzz totals and bzb/bzc set as side
+	''' the last row filter and returns True, with the 매출금액합계…기간후입금액 totals and bzb/bzc set as side
 	''' effects.
 	''' </summary>
 	Private Function F청구내역채우기() As Boolean
@@ -46,7 +46,7 @@ Partial Public Class CHUNGU
 		End If
 		UP1 = Val(util.SUBS(TmpStr, 1, 2))
 		' The layout is checked against A's upper bound before any spFIELD index is taken from it.
-		' A failed check returns before byj is opened, so no close is needed on this path.
+		' A failed check returns before DB연결 is opened, so no close is needed on this path.
 		If FreeFormUtil.CHK_FORM(UP1, A.GetUpperBound(0), TmpStr, "") = False Then
 			Me.Cursor = System.Windows.Forms.Cursors.Arrow
 			Return False
@@ -93,8 +93,8 @@ Partial Public Class CHUNGU
 		
 		' One DataTable collects every year's rows, so the view below filters and sorts across all
 		' years at once.
-		bym = New DataTable
-		byj.Open()
+		거래내역표 = New DataTable
+		DB연결.Open()
 		
 		' The range normally ends at the server clock's year. It extends one year when
 		' config.x전체테이블 already lists that next year's table; StrASCAN returning -1 means not
@@ -105,21 +105,21 @@ Partial Public Class CHUNGU
 		End If
 		
 		' Each pass builds the query for one year's table from cYY(iYYYY), mCust (used twice) and
-		' byq. It then appends to bym, so a range from bys = 2 years back gives three fills.
+		' byq. It then appends to 거래내역표, so a range from bys = 2 years back gives three fills.
 		For iYYYY = bys To yyyy_
 			sSELECT = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214770) & util.cYY(iYYYY) &
 				ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215236) & mCust &
 				ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215526) & mCust &
 				ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215558) & byq &
 				ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215596)
-			byk = New OleDb.OleDbDataAdapter(sSELECT, byj)
+			거래어댑터 = New OleDb.OleDbDataAdapter(sSELECT, DB연결)
 			
 			Try
-				byk.Fill(bym)
+				거래어댑터.Fill(거래내역표)
 			Catch EXCEPT As Exception
 				' On the first failing year the connection is closed and False returned. Rows
-				' already filled for earlier years stay in bym but are never shown.
-				byj.Close()
+				' already filled for earlier years stay in 거래내역표 but are never shown.
+				DB연결.Close()
 				Me.Cursor = System.Windows.Forms.Cursors.Arrow
 				MsgBox(EXCEPT.Message)
 				Return False
@@ -130,34 +130,34 @@ Partial Public Class CHUNGU
 		
 		' The view is filtered three times below; each RowFilter replaces the previous one while
 		' the sort stays fixed.
-		byo = New DataView(bym)
-		byo.RowStateFilter = DataViewRowState.CurrentRows
-		byo.Sort = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215602)
+		거래내역뷰 = New DataView(거래내역표)
+		거래내역뷰.RowStateFilter = DataViewRowState.CurrentRows
+		거래내역뷰.Sort = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215602)
 		
-		byv = 0
-		byw = 0
-		byy = 0
+		매출금액합계 = 0
+		매출부가세합계 = 0
+		매출단가합계 = 0
 		bzb = 0
 		bzf = 0
 		bze = 0
-		bzz = 0
+		기간후입금액 = 0
 		bzd = 0
 		
 		''영업-매입외
-		byo.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215642) & byr & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215666)
+		거래내역뷰.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215642) & byr & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215666)
 		
 		' Each row is routed by its code UP1, and the ElseIf order matters. Code 9 always goes to
 		' bzd. Codes 11 and 8 count only when iBUNRU equals mCust, and 12 and 28 only when iITEMCD
 		' does. Otherwise those rows fall through and are skipped, since the last test only
 		' accepts 1, 3 and 22.
-		For SS = 0 To byo.Count - 1
+		For SS = 0 To 거래내역뷰.Count - 1
 			
-			UP1 = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215672))
-			iBUNRU = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215684))
-			iITEMCD = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215696))
-			dGPRC = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215712))
-			dGUMAK = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215720))
-			dVAT = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215730))
+			UP1 = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215672))
+			iBUNRU = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215684))
+			iITEMCD = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215696))
+			dGPRC = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215712))
+			dGUMAK = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215720))
+			dVAT = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215730))
 			If UP1 = 9 Then
 				bzd = bzd + dGUMAK
 			ElseIf (UP1 = 5) Or (UP1 = 11 And mCust = iBUNRU) Or (UP1 = 8 And mCust = iBUNRU) Or (UP1 = 12 And mCust = iITEMCD) Or (UP1 = 28 And mCust = iITEMCD) Then
@@ -174,25 +174,25 @@ Partial Public Class CHUNGU
 			ElseIf (UP1 = 1) Or (UP1 = 3) Or (UP1 = 22) Then
 				' Codes 1, 3 and 22 feed three separate totals from the amount, price and VAT
 				' columns.
-				byv = byv + dGUMAK
-				byy = byy + dGPRC
-				byw = byw + dVAT
+				매출금액합계 = 매출금액합계 + dGUMAK
+				매출단가합계 = 매출단가합계 + dGPRC
+				매출부가세합계 = 매출부가세합계 + dVAT
 			End If
 		Next 
 		
 		''매입-매입외
-		byo.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215744) & byr & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215766)
+		거래내역뷰.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215744) & byr & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215766)
 		
 		' Same routing as the first pass, except that code 8 is not accepted and there is no
-		' 1/3/22 branch. Matches go to bzf and bzz instead of bze, so bzf holds the sum of both
+		' 1/3/22 branch. Matches go to bzf and 기간후입금액 instead of bze, so bzf holds the sum of both
 		' passes.
-		For II = 0 To byo.Count - 1
+		For II = 0 To 거래내역뷰.Count - 1
 			
-			UP1 = byo.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215772))
-			iBUNRU = byo.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215784))
-			iITEMCD = byo.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215796))
-			dGUMAK = byo.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215812))
-			dVAT = byo.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215822))
+			UP1 = 거래내역뷰.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215772))
+			iBUNRU = 거래내역뷰.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215784))
+			iITEMCD = 거래내역뷰.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215796))
+			dGUMAK = 거래내역뷰.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215812))
+			dVAT = 거래내역뷰.Item(II).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215822))
 			If UP1 = 9 Then
 				bzd = bzd + dGUMAK
 			ElseIf (UP1 = 5) Or (UP1 = 11 And mCust = iBUNRU) Or (UP1 = 12 And mCust = iITEMCD) Or (UP1 = 28 And mCust = iITEMCD) Then
@@ -202,46 +202,46 @@ Partial Public Class CHUNGU
 					dSUM1 = dGUMAK
 				End If
 				bzf = bzf + dSUM1
-				bzz = bzz + dSUM1
+				기간후입금액 = 기간후입금액 + dSUM1
 			End If
 		Next 
 		
 		' Both balances come from the same connection and customer. They differ in the date passed
-		' (byq versus byr, the value the row filters use) and in the final flag. byj must still be
+		' (byq versus byr, the value the row filters use) and in the final flag. DB연결 must still be
 		' open here.
-		bzb = MainUt.CUSTJAN_DATE(byj, byq, -1, mCust, 0D, 0D, True)
-		bzc = MainUt.CUSTJAN_DATE(byj, byr, -1, mCust, 0D, 0D, False)
+		bzb = MainUt.CUSTJAN_DATE(DB연결, byq, -1, mCust, 0D, 0D, True)
+		bzc = MainUt.CUSTJAN_DATE(DB연결, byr, -1, mCust, 0D, 0D, False)
 		
 		''매출수금
-		byo.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215836) & byr & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215940)
+		거래내역뷰.RowFilter = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215836) & byr & ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215940)
 		
 		' Sheet row SS mirrors view row SS. A filter matching nothing leaves zero rows and skips
 		' the loop.
-		cbf.fpS.RowCount = byo.Count
-		For SS = 0 To byo.Count - 1
-			cao = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215946))
-			iSOSEQ = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215964))
-			UP1 = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215974))
-			iBUNRU = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215986))
-			iITEMCD = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215998))
-			iSURYANG = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216014))
-			dGPRC = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216034))
-			dGRPRCV = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216042))
-			dJANADD = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216052))
-			dGUMAK = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216066))
-			dVAT = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216076))
-			SANAME = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216090))
-			MAESAJA = byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216106))
+		cbf.fpS.RowCount = 거래내역뷰.Count
+		For SS = 0 To 거래내역뷰.Count - 1
+			행거래일자 = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215946))
+			iSOSEQ = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215964))
+			UP1 = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215974))
+			iBUNRU = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215986))
+			iITEMCD = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(215998))
+			iSURYANG = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216014))
+			dGPRC = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216034))
+			dGRPRCV = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216042))
+			dJANADD = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216052))
+			dGUMAK = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216066))
+			dVAT = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216076))
+			SANAME = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216090))
+			MAESAJA = 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216106))
 			
 			' Null is turned into 0 here, unlike the fields above, which are read by implicit
 			' conversion under Option Strict Off.
-			iPAYCODE = CType(util.NullToNum(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216114))), Integer)
+			iPAYCODE = CType(util.NullToNum(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216114))), Integer)
 			
 			With cbf.fpS
 				UP2 = SS
 				' Written before the configured columns. If pos returns a column whose key also
 				' matches a case below, that later write replaces this text.
-				.Cells(UP2, cbf.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216134), True)).Text = util.YEAR4(cao) & util.drSTR(iSOSEQ,
+				.Cells(UP2, cbf.pos(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216134), True)).Text = util.YEAR4(행거래일자) & util.drSTR(iSOSEQ,
 					6)
 				
 				' SS2 indexes both spFIELD and the sheet column, so cell positions follow the
@@ -260,20 +260,20 @@ Partial Public Class CHUNGU
 					' A column whose key matches no case keeps its alignment but gets no text.
 					Select Case FLD
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216152)
-							.Cells(UP2, SS2).Text = util.YEAR4(cao)
+							.Cells(UP2, SS2).Text = util.YEAR4(행거래일자)
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216160)
-							.Cells(UP2, SS2).Text = util.STRT(cao, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216170),
+							.Cells(UP2, SS2).Text = util.STRT(행거래일자, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216170),
 								"")
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216176)
 							.Cells(UP2, SS2).Text = iSURYANG
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216188)
-							' Each such cell runs its own lookup through byj, which is why the
+							' Each such cell runs its own lookup through DB연결, which is why the
 							' connection stays open until the loop ends.
-							.Cells(UP2, SS2).Text = ItemUT.F대분류명(byj, byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216198)), 0)
+							.Cells(UP2, SS2).Text = ItemUT.F대분류명(DB연결, 거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216198)), 0)
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216218)
-							.Cells(UP2, SS2).Text = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216226)))
+							.Cells(UP2, SS2).Text = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216226)))
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216238)
-							.Cells(UP2, SS2).Text = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216246)))
+							.Cells(UP2, SS2).Text = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216246)))
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216256)
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216272), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216280)
@@ -307,19 +307,19 @@ Partial Public Class CHUNGU
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216380)
 							
-							.Cells(UP2, SS2).Text = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216394)))
+							.Cells(UP2, SS2).Text = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216394)))
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216410)
 							
-							.Cells(UP2, SS2).Text = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216424)))
+							.Cells(UP2, SS2).Text = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216424)))
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216442)
 							
-							.Cells(UP2, SS2).Text = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216450)))
+							.Cells(UP2, SS2).Text = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216450)))
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216464)
 							
-							.Cells(UP2, SS2).Text = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216476)))
+							.Cells(UP2, SS2).Text = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216476)))
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216490)
 							
@@ -352,29 +352,29 @@ Partial Public Class CHUNGU
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216566)
 							
-							.Cells(UP2, SS2).Text = util.STRT(cao, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216576), "")
+							.Cells(UP2, SS2).Text = util.STRT(행거래일자, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216576), "")
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216582)
 							
-							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216594))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216606), -1, -1)
+							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216594))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216606), -1, -1)
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216612)
 							
-							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216624))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216636), -1, -1)
+							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216624))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216636), -1, -1)
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216642)
 							
-							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216654))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216666), -1, -1)
+							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216654))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216666), -1, -1)
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216672)
-							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216682))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216696), -1, -1)
+							.Cells(UP2, SS2).Text = util.TRA(util.NullToNum(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216682))), config.xxPICPR, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216696), -1, -1)
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216702), ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216712)
 							
 							' F자유규격 is called with the row's value and SANAME, and element 0 or 1
 							' of its result is shown. It is called once per cell, so a row with
 							' both columns calls it twice.
-							Dim KBOX As String = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216722)))
+							Dim KBOX As String = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216722)))
 							Dim KBAN As String = SANAME
 							If FLD = ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216732) Then
 								.Cells(UP2, SS2).Text = MainUt.F자유규격(KBOX, KBAN)(0)
@@ -386,7 +386,7 @@ Partial Public Class CHUNGU
 							
 							' A null becomes 0 before being converted together with dGPRC by
 							' Ea2Box.
-							Dim 이동BOX As Integer = util.NullToNum(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216754)))
+							Dim 이동BOX As Integer = util.NullToNum(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216754)))
 							.Cells(UP2, SS2).Text = MainUt.Ea2Box(이동BOX, dGPRC, True, 0D, 0D, False)
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216764)
@@ -419,7 +419,7 @@ Partial Public Class CHUNGU
 						' it, not fixed at compile time.
 						Case config.SaName(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216944))
 							
-							.Cells(UP2, SS2).Text = util.NullToStr(byo.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216952)))
+							.Cells(UP2, SS2).Text = util.NullToStr(거래내역뷰.Item(SS).Item(ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216952)))
 							
 						Case ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(216968)
 							
@@ -431,11 +431,11 @@ Partial Public Class CHUNGU
 			End With
 		Next 
 		
-		byj.Close()
+		DB연결.Close()
 		
 		Return True
 		Finally
-			byj.Close()
+			DB연결.Close()
 		End Try
 	End Function
 End Class

@@ -5,9 +5,9 @@ Partial Public Class CHUNGU
   ''' Connection that the count query and the warehouse adapter both run on; it must be open before
   ''' mode 2 of F태성바인텍 runs.
   ''' </summary>
-  Private byj As System.Data.OleDb.OleDbConnection
-  Private byk As System.Data.OleDb.OleDbDataAdapter
-  Private byl As System.Data.OleDb.OleDbCommand
+  Private DB연결 As System.Data.OleDb.OleDbConnection
+  Private 거래어댑터 As System.Data.OleDb.OleDbDataAdapter
+  Private 출고조회명령 As System.Data.OleDb.OleDbCommand
   ''' <summary>
   ''' Warehouse table filled in mode 2. byp views its current rows sorted by name, and the fill step
   ''' resolves warehouse keys through that view.
@@ -18,12 +18,12 @@ Partial Public Class CHUNGU
   ''' Subtracted in the 총합계 and 총금액 formula, and printed as 당월매출.
   ''' </summary>
   Private 당월매출액 As Decimal
-  Private byy As Decimal
+  Private 매출단가합계 As Decimal
   Private bzo As String
   Private bzp As String
-  Private bzv As String
+  Private 전월말일자 As String
   ''' <summary>
-  ''' Printed as 전월미수 and added first in the total. For example, 전월미수액 100, byv 50, byw 5 and 당월매출액 30
+  ''' Printed as 전월미수 and added first in the total. For example, 전월미수액 100, 매출금액합계 50, 매출부가세합계 5 and 당월매출액 30
   ''' give 100 + 50 + 5 − 30 = 125.
   ''' </summary>
   Private 전월미수액 As Decimal
@@ -74,17 +74,17 @@ Partial Public Class CHUNGU
       인쇄창.is헤더 = False
     ElseIf n초기화 = 2 Then
       Dim pid As String = DBUtil.GuraeRead("col51", mCust, False, False)
-      byl = byj.CreateCommand
-      byl.CommandText = "select count(*) from 출고 where 출고번호=?"
+      출고조회명령 = DB연결.CreateCommand
+      출고조회명령.CommandText = "select count(*) from 출고 where 출고번호=?"
       ' A missing customer value is bound as an empty string instead of Nothing.
-      byl.Parameters.AddWithValue("?", If(pid, ""))
+      출고조회명령.Parameters.AddWithValue("?", If(pid, ""))
       ' NullToNum turns a null scalar into a number before the conversion, so 출고일치수 is set even when
       ' the query returns nothing.
-      출고일치수 = Convert.ToInt32(util.NullToNum(byl.ExecuteScalar))
-      byk = New OleDb.OleDbDataAdapter("select * from 창고 ", Me.byj)
+      출고일치수 = Convert.ToInt32(util.NullToNum(출고조회명령.ExecuteScalar))
+      거래어댑터 = New OleDb.OleDbDataAdapter("select * from 창고 ", Me.DB연결)
 
       창고표 = New DataTable
-      byk.Fill(창고표)
+      거래어댑터.Fill(창고표)
       byp = New DataView(창고표)
       byp.RowStateFilter = DataViewRowState.CurrentRows
       byp.Sort = "name"
@@ -103,7 +103,7 @@ Partial Public Class CHUNGU
       sh.DefaultStyle.VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
       sh.Cells(0, 0).Text = "거 래 명 세 서"
       sh.Cells(3, 0).Text = "상 호 : " & lb거래처.Text & "                  "
-      sh.Cells(7, 1).Text = util.TRG(byv + byw, config.xxPICGUM, "") & ""
+      sh.Cells(7, 1).Text = util.TRG(매출금액합계 + 매출부가세합계, config.xxPICGUM, "") & ""
 
       If 출고일치수 > 0 Then
         ' The same mCust value is passed as the key to every SaRead call in this branch.
@@ -116,15 +116,15 @@ Partial Public Class CHUNGU
         sh.Cells(8, 3).Text = ""
         sh.Cells(12, 0).Text = ""
       End If
-      sh.Cells(10, 2).Text = util.TRA(byv, config.xxPICGUM, "", -1, -1)
-      sh.Cells(10, 3).Text = util.TRA(byw, config.xxPICGUM, "", -1, -1)
-      sh.Cells(10, 4).Text = util.TRA(byv + byw, config.xxPICGUM, "", -1, -1)
+      sh.Cells(10, 2).Text = util.TRA(매출금액합계, config.xxPICGUM, "", -1, -1)
+      sh.Cells(10, 3).Text = util.TRA(매출부가세합계, config.xxPICGUM, "", -1, -1)
+      sh.Cells(10, 4).Text = util.TRA(매출금액합계 + 매출부가세합계, config.xxPICGUM, "", -1, -1)
       sh.Cells(10, 2, 10, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 
       ' With the checkbox on, the summary line uses the same formula as the 총합계 row in F대용라벨.
       If ck선택사항.Checked Then
-        sh.Cells(11, 0).Text = "합계 : " & util.TRG(전월미수액, config.xxPICGUM, "") & "        전회계금액 : " & util.TRG(byv + byw, config.xxPICGUM, "") & "        " & _
-                                          "총금액 : " & util.TRG(전월미수액 + byv + byw - 당월매출액, config.xxPICGUM, "")
+        sh.Cells(11, 0).Text = "합계 : " & util.TRG(전월미수액, config.xxPICGUM, "") & "        전회계금액 : " & util.TRG(매출금액합계 + 매출부가세합계, config.xxPICGUM, "") & "        " & _
+                                          "총금액 : " & util.TRG(전월미수액 + 매출금액합계 + 매출부가세합계 - 당월매출액, config.xxPICGUM, "")
 
       Else
         sh.Cells(11, 0).Text = ""
@@ -185,24 +185,24 @@ Partial Public Class CHUNGU
       sh.RowCount += 1
       c = sh.RowCount - 1
       sh.Cells(c, 인쇄창.pos("품명", True)).Text = "공급가액"
-      sh.Cells(c, 인쇄창.pos("단가", True)).Text = util.TRG(byy, config.xxPICEA, "")
+      sh.Cells(c, 인쇄창.pos("단가", True)).Text = util.TRG(매출단가합계, config.xxPICEA, "")
       sh.Cells(c, 인쇄창.pos("수량", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(byv, config.xxPICGUM, "")
+      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(매출금액합계, config.xxPICGUM, "")
       sh.Cells(c, 인쇄창.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       sh.RowCount += 1
       c = sh.RowCount - 1
       sh.Cells(c, 인쇄창.pos("품명", True)).Text = "부대세"
-      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(byw, config.xxPICGUM, "")
+      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(매출부가세합계, config.xxPICGUM, "")
       sh.Cells(c, 인쇄창.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       sh.RowCount += 1
       c = sh.RowCount - 1
       sh.Cells(c, 인쇄창.pos("품명", True)).Text = "청구액"
-      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(byv + byw, config.xxPICGUM, "")
+      sh.Cells(c, 인쇄창.pos("금액", True)).Text = util.TRG(매출금액합계 + 매출부가세합계, config.xxPICGUM, "")
       sh.Cells(c, 인쇄창.pos("적요", True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
       Return
     End If
 
-    sh.Cells(7, 0).Text = "상기금액 " & util.TRG(byv + byw, config.xxPICGUM, "") & "정 (VAT포함)"
+    sh.Cells(7, 0).Text = "상기금액 " & util.TRG(매출금액합계 + 매출부가세합계, config.xxPICGUM, "") & "정 (VAT포함)"
 
     ' Rows from 9 onward are copied into a detached sheet. That way only the body is sorted and
     ' the header rows above it stay in place.
@@ -243,22 +243,22 @@ Partial Public Class CHUNGU
     Next
     sh.RowCount += 1
     c = sh.RowCount - 1
-    ' The three summary rows use fixed columns here: the label in column 5, byy in column 7 and
+    ' The three summary rows use fixed columns here: the label in column 5, 매출단가합계 in column 7 and
     ' the amount in the last column.
     sh.Cells(c, 5).Text = "공급가액"
-    sh.Cells(c, 7).Text = util.TRG(byy, config.xxPICEA, "")
+    sh.Cells(c, 7).Text = util.TRG(매출단가합계, config.xxPICEA, "")
     sh.Cells(c, 7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
-    sh.Cells(c, sh.ColumnCount - 1).Text = util.TRG(byv, config.xxPICGUM, "")
+    sh.Cells(c, sh.ColumnCount - 1).Text = util.TRG(매출금액합계, config.xxPICGUM, "")
     sh.Cells(c, sh.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     sh.RowCount += 1
     c = sh.RowCount - 1
     sh.Cells(c, 5).Text = "부대세"
-    sh.Cells(c, sh.ColumnCount - 1).Text = util.TRG(byw, config.xxPICGUM, "")
+    sh.Cells(c, sh.ColumnCount - 1).Text = util.TRG(매출부가세합계, config.xxPICGUM, "")
     sh.Cells(c, sh.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     sh.RowCount += 1
     c = sh.RowCount - 1
     sh.Cells(c, 5).Text = "청구액"
-    sh.Cells(c, sh.ColumnCount - 1).Text = util.TRG(byv + byw, config.xxPICGUM, "")
+    sh.Cells(c, sh.ColumnCount - 1).Text = util.TRG(매출금액합계 + 매출부가세합계, config.xxPICGUM, "")
     sh.Cells(c, sh.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     sh.RowCount += 1
     c = sh.RowCount - 1
@@ -268,7 +268,7 @@ Partial Public Class CHUNGU
     sh.Cells(c, 1).ColumnSpan = 2
     sh.Cells(c, 0).Text = "전월미수"
     sh.Cells(c, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
-    sh.Cells(c, 1).Text = bzv
+    sh.Cells(c, 1).Text = 전월말일자
     sh.Cells(c, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
     sh.Cells(c, 3).Text = util.TRA(전월미수액, config.xxPICGUM, "", -1, -1)
     sh.Cells(c, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
@@ -279,7 +279,7 @@ Partial Public Class CHUNGU
     sh.Cells(c, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
     sh.Cells(c, 1).Text = byq & "/" & byr
     sh.Cells(c, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-    sh.Cells(c, 3).Text = util.TRA(byv + byw, config.xxPICGUM, "", -1, -1)
+    sh.Cells(c, 3).Text = util.TRA(매출금액합계 + 매출부가세합계, config.xxPICGUM, "", -1, -1)
     sh.Cells(c, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     sh.RowCount += 1
     c = sh.RowCount - 1
@@ -297,8 +297,8 @@ Partial Public Class CHUNGU
     sh.Cells(c, 0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
     sh.Cells(c, 1).Text = byr
     sh.Cells(c, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-    ' 총합계 = 전월미수액 + byv + byw − 당월매출액, the same value as 총금액 in F태성바인텍.
-    sh.Cells(c, 3).Text = util.TRA(전월미수액 + byv + byw - 당월매출액, config.xxPICGUM, "", -1, -1)
+    ' 총합계 = 전월미수액 + 매출금액합계 + 매출부가세합계 − 당월매출액, the same value as 총금액 in F태성바인텍.
+    sh.Cells(c, 3).Text = util.TRA(전월미수액 + 매출금액합계 + 매출부가세합계 - 당월매출액, config.xxPICGUM, "", -1, -1)
     sh.Cells(c, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
     c = d
     '적요 내역

@@ -9,11 +9,11 @@ Partial Public Class CHUNGU
     Private byq As String
     Private byr As String
     ''' <summary>
-    ''' byv and byw are always added together: the sum goes into the last sheet's first total line
+    ''' 매출금액합계 and 매출부가세합계 are always added together: the sum goes into the last sheet's first total line
     ''' and into the grand total.
     ''' </summary>
-    Private byv As Decimal
-    Private byw As Decimal
+    Private 매출금액합계 As Decimal
+    Private 매출부가세합계 As Decimal
     Private bzb As Decimal
     Private bzd As Decimal
     Private bzf As Decimal
@@ -190,7 +190,7 @@ Partial Public Class CHUNGU
         Next
 
         Dim lGubunSum As Decimal
-        ' This balance is combined with byv and byw: their sum is the figure on every page and the
+        ' This balance is combined with 매출금액합계 and 매출부가세합계: their sum is the figure on every page and the
         ' last sheet's grand total.
         lGubunSum = bzb - bzf + bzd
 
@@ -204,16 +204,16 @@ Partial Public Class CHUNGU
                 Page = iSH + 1 : .Cells(3, 7).Text = F인쇄시각(인쇄창.fp.Sheets.Count)
 
                 .Cells(8, 2).CellType = TxtCell : .Cells(8, 2).Formula = ""
-                .Cells(8, 2).Text = TRG(lGubunSum + byv + byw, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214638)) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214644)
+                .Cells(8, 2).Text = TRG(lGubunSum + 매출금액합계 + 매출부가세합계, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214638)) + ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214644)
 
-                ' Only the last sheet gets the three-line total block: byv plus byw, the balance,
+                ' Only the last sheet gets the three-line total block: 매출금액합계 plus 매출부가세합계, the balance,
                 ' and their sum.
                 If iSH = 인쇄창.fp.Sheets.Count - 1 Then
                     .Cells(42, 7, 44, 7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
 
-                    .Cells(42, 7).Text = TRG(byv + byw, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214650)).Trim
+                    .Cells(42, 7).Text = TRG(매출금액합계 + 매출부가세합계, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214650)).Trim
                     .Cells(43, 7).Text = TRG(lGubunSum, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214656)).Trim
-                    .Cells(44, 7).Text = TRG(lGubunSum + byv + byw, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214662)).Trim '합계
+                    .Cells(44, 7).Text = TRG(lGubunSum + 매출금액합계 + 매출부가세합계, xxPICGUM, ed6Ijd6V48tSg9p6EG.enOkNhWuVuCNOPbMVj.eaFkVdCf4(214662)).Trim '합계
                 End If
             End With
         Next

@@ -34,9 +34,9 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' bzu is the 1-based layout number (combo index 0 gives 1), and every later branch is
+        ' 양식번호 is the 1-based layout number (combo index 0 gives 1), and every later branch is
         ' chosen by it.
-        bzu = cb양식.SelectedIndex + 1
+        양식번호 = cb양식.SelectedIndex + 1
         Dim tmp거래처코드 As Integer = 0
         ' And does not short-circuit, so VIP유료(False) is evaluated even when mCust or
         ' config.svRCOMP is zero.
@@ -47,7 +47,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
             End If
         End If
 
-        Select Case bzu
+        Select Case 양식번호
             ' Layout 8 runs only after VIP유료(True) succeeds, and F경남정보통신 produces all of its
             ' output.
             Case 8
@@ -57,7 +57,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         End Select
         ' The fixed nine-item option only affects layouts 1 to 3; other layouts ignore the
         ' checkbox.
-        If ck항목9개고정.Checked = True AndAlso bzu <= 3 Then
+        If ck항목9개고정.Checked = True AndAlso 양식번호 <= 3 Then
             F표준간결()
             Exit Sub
         End If
@@ -89,7 +89,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         인쇄창.p상호 = GuraeRead("상호", mCust)
         인쇄창.p휴대폰 = GuraeRead("휴대폰", mCust)
 
-        If bzu = 5 Then
+        If 양식번호 = 5 Then
             ' Layout 5 skips layout-string parsing, and F태성바인텍 is called again with stage 2 after
             ' the connection opens and stage 3 after the rows are read.
             F태성바인텍(1)
@@ -98,7 +98,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
             ' An empty or non-numeric saved value makes Val return 0, so the default layout string
             ' FF(0, 0) is used instead.
             If Val(SUBS(문자열, 1, 2)) = 0 Then 문자열 = FF(0, 0)
-            If bzu = 7 Then
+            If 양식번호 = 7 Then
                 ' Layout 7 has a built-in layout string only when cfgFWORK is 38; any other
                 ' setting shows a message and stops after restoring the cursor.
                 If cfgFWORK = 38 Then
@@ -111,15 +111,15 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                 인쇄창.Text = "대용라벨 사용자출력"
                 인쇄창.Title = "대용라벨 사용자출력"
             Else
-                ' A non-empty saved margin text becomes the title cbg; otherwise a fixed caption
-                ' is used, and cbg is also written into cell (0, 0) below.
+                ' A non-empty saved margin text becomes the title 출력제목; otherwise a fixed caption
+                ' is used, and 출력제목 is also written into cell (0, 0) below.
                 If cfgRead(Key양식여백문자열, "") <> "" Then
-                    cbg = TRIM(cfgRead(Key양식여백문자열, ""))
+                    출력제목 = TRIM(cfgRead(Key양식여백문자열, ""))
                 Else
-                    cbg = "견적서,청구서 출력"
+                    출력제목 = "견적서,청구서 출력"
                 End If
-                인쇄창.MeText양식여백 = cbg
-                인쇄창.Text = cbg & " - " & lb거래처.Text & " - " & YEAR4(byq) & " ~ " & YEAR4(byr)
+                인쇄창.MeText양식여백 = 출력제목
+                인쇄창.Text = 출력제목 & " - " & lb거래처.Text & " - " & YEAR4(byq) & " ~ " & YEAR4(byr)
                 인쇄창.Title = 인쇄창.Text
             End If
             Dim 항목수 As Integer
@@ -174,7 +174,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                 myFps.Cells(ii, 3).ColumnSpan = myFps.ColumnCount - 3 : myFps.Cells(ii, 3).HorizontalAlignment = CellHorizontalAlignment.Right
             Next
             myFps.DefaultStyle.CellType = TxtCell
-            myFps.Cells(0, 0).Text = cbg
+            myFps.Cells(0, 0).Text = 출력제목
             If ck기간표시.Checked = True Then
                 myFps.Cells(2, 0).Text = " (" & YEAR4(byq) & " - " & YEAR4(byr) & ")"
             Else
@@ -227,7 +227,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         인쇄창.is견적서 = True
         인쇄창.is청구서 = True
         인쇄창.is외곽선 = False : 인쇄창.is그리드 = False : 인쇄창.is스킨 = False
-        인쇄창.c팩스번호 = bzt.Trim()
+        인쇄창.c팩스번호 = 인쇄팩스번호.Trim()
         인쇄창.c환경폭디폴트 = "150"
         인쇄창.c환경줄디폴트 = "40"
         인쇄창.c환경폰트디폴트 = "Gulim"
@@ -235,7 +235,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
 
         ' Layout 4 is refused here with a message; for all other layouts strDTP excludes records
         ' whose 업무구분 equals it.
-        If bzu = 4 Then
+        If 양식번호 = 4 Then
             strDTP = "세금계산서"
             Me.Cursor = Cursors.Arrow
             SIGN("해당양식의 출력을 지원하지 않습니다.", 2)
@@ -246,16 +246,16 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
 
 
         ' Totals are reset so repeated clicks do not add to the previous run.
-        byv = 0 : byw = 0 : 당월매출액 = 0 : byy = 0 : byz = 0
+        매출금액합계 = 0 : 매출부가세합계 = 0 : 당월매출액 = 0 : 매출단가합계 = 0 : byz = 0
 
-        ' Emptying bzk makes StrASCAN match only lines merged in this run.
-        ReDim bzk(-1), bzg(-1), bzh(-1), bzi(-1), bzj(-1), bzn(-1), bzl(-1), bzm(-1)
+        ' Emptying 병합키 makes StrASCAN match only lines merged in this run.
+        ReDim 병합키(-1), 병합단가(-1), 병합판매단가(-1), 병합수량(-1), 병합금액(-1), bzn(-1), 병합품명(-1), 병합비고(-1)
 
         ' The connection stays open through the row loop, which calls F대분류명 with it, and through
         ' the balance reads, and closes at the end or when a fill fails.
-        If byj.State = System.Data.ConnectionState.Open Then byj.Close()
-        byj.Open() : ParentsConfig(byj)
-        Select Case bzu
+        If DB연결.State = System.Data.ConnectionState.Open Then DB연결.Close()
+        DB연결.Open() : ParentsConfig(DB연결)
+        Select Case 양식번호
             Case 5
                 F태성바인텍(2)
             Case 6
@@ -263,7 +263,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         End Select
         비고목록 = New ArrayList
         상세목록 = New ArrayList
-        bym = New System.Data.DataTable
+        거래내역표 = New System.Data.DataTable
 
         ' With the until-now option, the query end moves to the virtual clock and the year loop is
         ' extended to that clock's year by overwriting byt.
@@ -274,7 +274,7 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         End If
 
         ' Each year lives in its own table named with cYY(i), and every fill appends to the same
-        ' bym. OleDb binds ? parameters by position, so the five AddWithValue calls must keep the
+        ' 거래내역표. OleDb binds ? parameters by position, so the five AddWithValue calls must keep the
         ' placeholder order.
         For i = bys To byt
             tmpSQL = "SELECT APTHEAD.거래일자 AS 거래일자 ,APTHEAD.일련번호 AS 일련번호 ,상품명 AS 내품명,비고 AS 내비고 , APTHEAD.루틴구분 AS 루틴구분 ,수량 AS 내수량 ,단가 AS 내단가, 판매단가 AS 판매단가, 판매거래처코드 AS 판매거래처코드,거래처코드 AS 매입거래처코드,상품코드 AS 상품코드, 규격 AS 규격, 거래순번 AS 거래순번 ,금액 AS 내금액, 부가세 AS 부가세 FROM APTLIST" & cYY(i) &
@@ -284,110 +284,110 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                 ") AND (APTHEAD.거래일자>=?" &
                 ") AND (APTHEAD.거래일자<=?" &
                 ")"
-            byk = New OleDb.OleDbDataAdapter(tmpSQL, byj)
-            byk.SelectCommand.Parameters.AddWithValue("@업무구분", strDTP)
-            byk.SelectCommand.Parameters.AddWithValue("@판매거래처코드", mCust)
-            byk.SelectCommand.Parameters.AddWithValue("@거래처코드", mCust)
-            byk.SelectCommand.Parameters.AddWithValue("@시작일자", byq)
-            byk.SelectCommand.Parameters.AddWithValue("@종료일자", tmpDATE)
+            거래어댑터 = New OleDb.OleDbDataAdapter(tmpSQL, DB연결)
+            거래어댑터.SelectCommand.Parameters.AddWithValue("@업무구분", strDTP)
+            거래어댑터.SelectCommand.Parameters.AddWithValue("@판매거래처코드", mCust)
+            거래어댑터.SelectCommand.Parameters.AddWithValue("@거래처코드", mCust)
+            거래어댑터.SelectCommand.Parameters.AddWithValue("@시작일자", byq)
+            거래어댑터.SelectCommand.Parameters.AddWithValue("@종료일자", tmpDATE)
 
             Try
                 ' A failed fill closes the connection and returns, and the preview form is not
                 ' shown.
-                byk.Fill(bym)
+                거래어댑터.Fill(거래내역표)
             Catch e As Exception
-                byj.Close()
+                DB연결.Close()
                 Me.Cursor = Cursors.Arrow
                 MsgBox(e.Message)
                 Exit Sub
             End Try
 
         Next i
-        byo = New DataView(bym)
-        byo.RowStateFilter = DataViewRowState.CurrentRows
+        거래내역뷰 = New DataView(거래내역표)
+        거래내역뷰.RowStateFilter = DataViewRowState.CurrentRows
         ' Sorting by date and then routine code puts same-day records in ascending routine order
         ' before the loop reads them.
-        byo.Sort = "거래일자, 루틴구분"
+        거래내역뷰.Sort = "거래일자, 루틴구분"
 
         If ck기간입금액_현재.Checked = True Then
-            bzz = 0
+            기간후입금액 = 0
             ' Records after the period end exist only because the end date was extended, and they
-            ' count as payments in 당월매출액 and bzz without being listed. The text comparison relies on
+            ' count as payments in 당월매출액 and 기간후입금액 without being listed. The text comparison relies on
             ' DTOC producing dates that sort as text.
-            byo.RowFilter = "거래일자> '" & byr & "'"
-            For j = 0 To byo.Count - 1
-                cac = byo(j)("루틴구분")
-                cag = byo(j)("판매거래처코드")
-                cah = byo(j)("매입거래처코드")
-                cam = byo(j)("내금액")
-                can = byo(j)("부가세")
+            거래내역뷰.RowFilter = "거래일자> '" & byr & "'"
+            For j = 0 To 거래내역뷰.Count - 1
+                행루틴구분 = 거래내역뷰(j)("루틴구분")
+                행판매거래처 = 거래내역뷰(j)("판매거래처코드")
+                행매입거래처 = 거래내역뷰(j)("매입거래처코드")
+                행금액 = 거래내역뷰(j)("내금액")
+                can = 거래내역뷰(j)("부가세")
                 ' Routine 5 always counts; routine 11 counts only when the customer is the selling
                 ' side, and 12 and 28 only when it is the buying side. Routine 11 adds VAT, so
                 ' 100,000 plus 10,000 counts as 110,000, while the others count the amount alone.
-                If (cac = 5) Or (cac = 11 And mCust = cag) Or (cac = 12 And mCust = cah) Or (cac = 28 And mCust = cah) Then
-                    If cac = 11 Then
-                        ItemValue = cam + can
+                If (행루틴구분 = 5) Or (행루틴구분 = 11 And mCust = 행판매거래처) Or (행루틴구분 = 12 And mCust = 행매입거래처) Or (행루틴구분 = 28 And mCust = 행매입거래처) Then
+                    If 행루틴구분 = 11 Then
+                        ItemValue = 행금액 + can
                     Else
-                        ItemValue = cam
+                        ItemValue = 행금액
                     End If
                     당월매출액 = 당월매출액 + ItemValue
-                    bzz = bzz + ItemValue
+                    기간후입금액 = 기간후입금액 + ItemValue
                 End If
             Next j
             ' Narrows the view back to the period so the main loop sees no extended records.
-            byo.RowFilter = "거래일자 <= '" & byr & "' "
+            거래내역뷰.RowFilter = "거래일자 <= '" & byr & "' "
         End If
 
 
-        For j = 0 To byo.Count - 1
-            cao = byo(j)("거래일자")
-            cab = byo(j)("일련번호")
-            cac = byo(j)("루틴구분")
-            cag = byo(j)("판매거래처코드")
-            cah = byo(j)("매입거래처코드")
-            cae = byo(j)("상품코드")
-            caj = byo(j)("내단가")
-            cak = byo(j)("판매단가")
-            cal = byo(j)("내수량")
-            cam = byo(j)("내금액")
-            can = byo(j)("부가세")
-            cap = byo(j)("규격")
-            caf = byo(j)("거래순번")
-            cad = CType(NullToNum(byo(j)("내비고")), Integer)
+        For j = 0 To 거래내역뷰.Count - 1
+            행거래일자 = 거래내역뷰(j)("거래일자")
+            cab = 거래내역뷰(j)("일련번호")
+            행루틴구분 = 거래내역뷰(j)("루틴구분")
+            행판매거래처 = 거래내역뷰(j)("판매거래처코드")
+            행매입거래처 = 거래내역뷰(j)("매입거래처코드")
+            행상품코드 = 거래내역뷰(j)("상품코드")
+            행단가 = 거래내역뷰(j)("내단가")
+            행판매단가 = 거래내역뷰(j)("판매단가")
+            행수량 = 거래내역뷰(j)("내수량")
+            행금액 = 거래내역뷰(j)("내금액")
+            can = 거래내역뷰(j)("부가세")
+            행규격 = 거래내역뷰(j)("규격")
+            행거래순번 = 거래내역뷰(j)("거래순번")
+            행비고번호 = CType(NullToNum(거래내역뷰(j)("내비고")), Integer)
 
-            ' Routines 1, 3 and 22 are the sales lines: byv sums amounts, byy sums unit prices and
-            ' byw sums VAT.
-            If (cac = 1) Or (cac = 3) Or (cac = 22) Then
-                byv = byv + cam : byy = byy + caj : byw = byw + can
+            ' Routines 1, 3 and 22 are the sales lines: 매출금액합계 sums amounts, 매출단가합계 sums unit prices and
+            ' 매출부가세합계 sums VAT.
+            If (행루틴구분 = 1) Or (행루틴구분 = 3) Or (행루틴구분 = 22) Then
+                매출금액합계 = 매출금액합계 + 행금액 : 매출단가합계 = 매출단가합계 + 행단가 : 매출부가세합계 = 매출부가세합계 + can
                 ' The merge key is the product code and the quantity, each padded to 10
                 ' characters. Two rows for product 123 with quantity 2 and amount 2,000 each
                 ' become one entry with quantity 2 and amount 4,000, keeping the first row's name
                 ' and remark.
-                k = StrASCAN(bzk, drSTR(cae, 10) + drSTR(cal, 10))
+                k = StrASCAN(병합키, drSTR(행상품코드, 10) + drSTR(행수량, 10))
                 If k = -1 Then
-                    arrStrADD(bzk, drSTR(cae, 10) + drSTR(cal, 10))
-                    arrStrADD(bzl, NullToStr(byo(j)("내품명")))
-                    arrStrADD(bzm, NullToStr(byo(j)("내비고")))
+                    arrStrADD(병합키, drSTR(행상품코드, 10) + drSTR(행수량, 10))
+                    arrStrADD(병합품명, NullToStr(거래내역뷰(j)("내품명")))
+                    arrStrADD(병합비고, NullToStr(거래내역뷰(j)("내비고")))
                     arrStrADD(bzn, "")
-                    arrDecADD(bzg, caj)
-                    arrDecADD(bzh, cak)
-                    arrDecADD(bzi, cal)
-                    arrDecADD(bzj, cam)
+                    arrDecADD(병합단가, 행단가)
+                    arrDecADD(병합판매단가, 행판매단가)
+                    arrDecADD(병합수량, 행수량)
+                    arrDecADD(병합금액, 행금액)
                 Else
-                    bzg(k) = bzg(k) + caj : bzh(k) = bzh(k) + cak : bzj(k) = bzj(k) + cam
+                    병합단가(k) = 병합단가(k) + 행단가 : 병합판매단가(k) = 병합판매단가(k) + 행판매단가 : 병합금액(k) = 병합금액(k) + 행금액
                 End If
                 '--------------------------------------------------------
-                If bzu = 5 Then
-                    ' Layout 5 also groups by date plus cad padded to 10, keeping summed amount,
+                If 양식번호 = 5 Then
+                    ' Layout 5 also groups by date plus 행비고번호 padded to 10, keeping summed amount,
                     ' VAT and total in 상세목록.
-                    tmpSTR2 = cao & drSTR(cad, 10)
+                    tmpSTR2 = 행거래일자 & drSTR(행비고번호, 10)
                     k = altASCAN(상세목록, tmpSTR2)
                     If k = -1 Then
-                        상세목록.Add(New Object() {tmpSTR2, cam, can, cam + can})
+                        상세목록.Add(New Object() {tmpSTR2, 행금액, can, 행금액 + can})
                     Else
-                        상세목록(k)(1) = 상세목록(k)(1) + cam
+                        상세목록(k)(1) = 상세목록(k)(1) + 행금액
                         상세목록(k)(2) = 상세목록(k)(2) + can
-                        상세목록(k)(3) = 상세목록(k)(3) + cam + can
+                        상세목록(k)(3) = 상세목록(k)(3) + 행금액 + can
                     End If
                 End If
 
@@ -397,19 +397,19 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
 
             ' Payment rows use the same rule as the extended-period check, and each one is queued
             ' in 비고목록 with its date, routine and value for the finishing routine.
-            If (cac = 5) Or (cac = 11 And mCust = cag) Or (cac = 12 And mCust = cah) Or (cac = 28 And mCust = cah) Then
-                If (cac = 11) Then
-                    ItemValue = cam + can
+            If (행루틴구분 = 5) Or (행루틴구분 = 11 And mCust = 행판매거래처) Or (행루틴구분 = 12 And mCust = 행매입거래처) Or (행루틴구분 = 28 And mCust = 행매입거래처) Then
+                If (행루틴구분 = 11) Then
+                    ItemValue = 행금액 + can
                 Else
-                    ItemValue = cam
+                    ItemValue = 행금액
                 End If
 
                 당월매출액 = 당월매출액 + ItemValue
-                비고목록.Add(New Object() {cao, cac, ItemValue})
+                비고목록.Add(New Object() {행거래일자, 행루틴구분, ItemValue})
             End If
             ' Every sales row gets its own sheet row except on layouts 4 and 5; when cfgFWORK is
             ' 38, rows with product code 96 are left out.
-            If ((cac = 1) Or (cac = 3) Or (cac = 22)) And bzu <> 4 And bzu <> 5 And (cfgFWORK <> 38 Or (cfgFWORK = 38 And cae <> 96)) Then
+            If ((행루틴구분 = 1) Or (행루틴구분 = 3) Or (행루틴구분 = 22)) And 양식번호 <> 4 And 양식번호 <> 5 And (cfgFWORK <> 38 Or (cfgFWORK = 38 And 행상품코드 <> 96)) Then
 
                 With 인쇄창.fp.Sheets(0)
                     .RowCount = .RowCount + 1
@@ -425,51 +425,51 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                         문자열 = 인쇄창.spFIELD(M, 0)
                         Select Case 문자열
                             Case "거래일자"
-                                .Cells(L, M).Text = YEAR4(cao)
+                                .Cells(L, M).Text = YEAR4(행거래일자)
                             Case "일자"
-                                .Cells(L, M).Text = STRT(cao, "-", "")
+                                .Cells(L, M).Text = STRT(행거래일자, "-", "")
                             Case "상품코드"
-                                .Cells(L, M).Text = cae
+                                .Cells(L, M).Text = 행상품코드
                             Case "대분류"
-                                .Cells(L, M).Text = F대분류명(byj, byo(j)("상품코드"), 0)
+                                .Cells(L, M).Text = F대분류명(DB연결, 거래내역뷰(j)("상품코드"), 0)
                             Case "품명"
-                                .Cells(L, M).Text = NullToStr(byo(j)("내품명"))
+                                .Cells(L, M).Text = NullToStr(거래내역뷰(j)("내품명"))
                             Case "비고"
-                                .Cells(L, M).Text = NullToStr(byo(j)("내비고"))
+                                .Cells(L, M).Text = NullToStr(거래내역뷰(j)("내비고"))
                             Case "순번"
                                 출력순번 = 출력순번 + 1
                                 .Cells(L, M).Text = drSTR(출력순번, 4)
                             Case "규격", "규격명"
-                                .Cells(L, M).Text = cap
+                                .Cells(L, M).Text = 행규격
                             Case "단가"
-                                .Cells(L, M).Text = TRA(caj, xxPICEA)
+                                .Cells(L, M).Text = TRA(행단가, xxPICEA)
                             Case "판매단가"
-                                .Cells(L, M).Text = TRA(cak, xxPICEA)
+                                .Cells(L, M).Text = TRA(행판매단가, xxPICEA)
                             Case "수량"
-                                .Cells(L, M).Text = TRA(cal, xxPICPR)
+                                .Cells(L, M).Text = TRA(행수량, xxPICPR)
                             Case "금액"
-                                .Cells(L, M).Text = TRG(cam, xxPICGUM)
+                                .Cells(L, M).Text = TRG(행금액, xxPICGUM)
                             Case "부가세"
                                 .Cells(L, M).Text = TRG(can, xxPICGUM)
                             Case "계산서금액"
-                                .Cells(L, M).Text = TRG(cam + can, xxPICGUM)
+                                .Cells(L, M).Text = TRG(행금액 + can, xxPICGUM)
                             Case "규격"
-                                .Cells(L, M).Text = NullToStr(byo(j)("규격"))
+                                .Cells(L, M).Text = NullToStr(거래내역뷰(j)("규격"))
                             Case "규격2"
-                                str출력값조정 = Split(cap, "/", , vbBinaryCompare)
+                                str출력값조정 = Split(행규격, "/", , vbBinaryCompare)
                                 ReDim Preserve str출력값조정(2)
                                 .Cells(L, M).Text = str출력값조정(1)
                             Case "사이즈"
-                                .Cells(L, M).Text = NullToStr(byo(j)("규격1"))
+                                .Cells(L, M).Text = NullToStr(거래내역뷰(j)("규격1"))
                             Case "속성"
-                                .Cells(L, M).Text = NullToStr(byo(j)("규격2"))
+                                .Cells(L, M).Text = NullToStr(거래내역뷰(j)("규격2"))
                             Case "순번"
                                 출력순번 = 출력순번 + 1
                                 .Cells(L, M).Text = drSTR(출력순번, 4)
                             Case "규격1", "규격2", "규격3"
                                 ' The spec text is split on "/" and the array is padded to three
                                 ' slots, so "A4/80g" gives "A4", "80g" and an empty third part.
-                                str출력값조정 = Split(cap, "/", , vbBinaryCompare)
+                                str출력값조정 = Split(행규격, "/", , vbBinaryCompare)
                                 ReDim Preserve str출력값조정(2)
                                 Select Case 문자열
                                     Case "규격1"
@@ -480,46 +480,46 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
                                         .Cells(L, M).Text = str출력값조정(2)
                                 End Select
                             Case "구분"
-                                .Cells(L, M).Text = STRT(cao, "-", "")
+                                .Cells(L, M).Text = STRT(행거래일자, "-", "")
                             Case "순번"
-                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("매출액")), xxPICPR)
+                                .Cells(L, M).Text = TRA(NullToNum(거래내역뷰(j)("매출액")), xxPICPR)
                             Case "순번"
-                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("전잔고")), xxPICPR)
+                                .Cells(L, M).Text = TRA(NullToNum(거래내역뷰(j)("전잔고")), xxPICPR)
                             Case "순번"
-                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("입금액")), xxPICPR)
+                                .Cells(L, M).Text = TRA(NullToNum(거래내역뷰(j)("입금액")), xxPICPR)
                             Case "순번"
-                                .Cells(L, M).Text = TRA(NullToNum(byo(j)("후잔고")), xxPICPR)
+                                .Cells(L, M).Text = TRA(NullToNum(거래내역뷰(j)("후잔고")), xxPICPR)
                             Case "전표번호", "No"
                                 ' F자유규격 returns a pair; element 0 fills the 전표번호 column and
                                 ' element 1 fills the No column.
-                                tmpSTR = NullToStr(byo(j)("전표번호"))
-                                tmpSTR2 = cap
+                                tmpSTR = NullToStr(거래내역뷰(j)("전표번호"))
+                                tmpSTR2 = 행규격
                                 If 문자열 = "전표번호" Then
                                     .Cells(L, M).Text = MainUt.F자유규격(tmpSTR, tmpSTR2)(0)
                                 Else
                                     .Cells(L, M).Text = MainUt.F자유규격(tmpSTR, tmpSTR2)(1)
                                 End If
                             Case "이미지길이"
-                                calLENGTH = CType(NullToNum(byo(j)("내비고")), Integer)
-                                .Cells(L, M).Text = MainUt.Ea2Box(calLENGTH, caj, True)
+                                calLENGTH = CType(NullToNum(거래내역뷰(j)("내비고")), Integer)
+                                .Cells(L, M).Text = MainUt.Ea2Box(calLENGTH, 행단가, True)
                             Case "이미지"
-                                .Cells(L, M).Text = TRA(ItemRead("작업칼라", (cae)), xxPICPR)
+                                .Cells(L, M).Text = TRA(ItemRead("작업칼라", (행상품코드)), xxPICPR)
                             Case "용지색"
-                                .Cells(L, M).Text = TRA(ItemRead("용지색", (cae)), xxPICPR)
+                                .Cells(L, M).Text = TRA(ItemRead("용지색", (행상품코드)), xxPICPR)
                             Case "지질"
-                                .Cells(L, M).Text = TRA(ItemRead("지질", (cae)), xxPICPR)
+                                .Cells(L, M).Text = TRA(ItemRead("지질", (행상품코드)), xxPICPR)
                             Case "평량"
-                                .Cells(L, M).Text = TRA(ItemRead("평량", (cae)), xxPICPR)
+                                .Cells(L, M).Text = TRA(ItemRead("평량", (행상품코드)), xxPICPR)
                             Case "판형"
-                                .Cells(L, M).Text = TRA(ItemRead("판형", (cae)), xxPICPR)
+                                .Cells(L, M).Text = TRA(ItemRead("판형", (행상품코드)), xxPICPR)
                             Case "인쇄도수"
-                                .Cells(L, M).Text = TRA(ItemRead("인쇄도수", (cae)), xxPICPR)
+                                .Cells(L, M).Text = TRA(ItemRead("인쇄도수", (행상품코드)), xxPICPR)
                             Case SaName("로트")
-                                .Cells(L, M).Text = NullToStr(byo(j)("로트"))
+                                .Cells(L, M).Text = NullToStr(거래내역뷰(j)("로트"))
                             Case "제작사양"
-                                .Cells(L, M).Text = KSTR2(cac, caj)
+                                .Cells(L, M).Text = KSTR2(행루틴구분, 행단가)
                             Case "전표비고"
-                                .Cells(L, M).Text = GTIT전표비고(cbq, YEAR4(cao), cab, cac, cag, "")
+                                .Cells(L, M).Text = GTIT전표비고(cbq, YEAR4(행거래일자), cab, 행루틴구분, 행판매거래처, "")
 
                         End Select
                     Next M
@@ -530,17 +530,17 @@ Partial Public Class CHUNGU : Inherits System.Windows.Forms.Form
         '---------------------------------------------------
 
 
-        bza = CUSTJAN_DATE(byj, byr, , mCust)
-        ' bzv is the day before the period start, so 전월미수액 is the balance carried into the period
-        ' and bza is the balance at its end; a period starting on the 1st reads the last day of
+        기말미수액 = CUSTJAN_DATE(DB연결, byr, , mCust)
+        ' 전월말일자 is the day before the period start, so 전월미수액 is the balance carried into the period
+        ' and 기말미수액 is the balance at its end; a period starting on the 1st reads the last day of
         ' the previous month.
-        bzv = DTOC(CTOD(YEAR4(byq)).AddDays(-1))
-        전월미수액 = CUSTJAN_DATE(byj, bzv, , mCust)
-        byj.Close()
+        전월말일자 = DTOC(CTOD(YEAR4(byq)).AddDays(-1))
+        전월미수액 = CUSTJAN_DATE(DB연결, 전월말일자, , mCust)
+        DB연결.Close()
 
         ' The finishing routine depends on the layout: layouts 1 to 3 and 6 use F표준, while 5 and 7
         ' use their own routines.
-        Select Case bzu
+        Select Case 양식번호
             Case 4
                 F유통밴드()
                 Me.Cursor = Cursors.Arrow
