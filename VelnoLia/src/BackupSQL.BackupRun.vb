@@ -25,32 +25,32 @@ Partial Public Class BackupSQL
     ''' </summary>
     Private aaa As ArrayList
     Private 백업스레드 As Thread
-    Private aaf As Boolean
-    Private aag As String
-    Private aah As String
-    Private aai As String
-    Private aaj As String
-    Private aak As String
-    Private aal As String
+    Private is화면준비완료 As Boolean
+    Private 프로그램폴더 As String
+    Private 백업MDB파일 As String
+    Private 사용자폴더 As String
+    Private 백업설정키 As String
+    Private 백업설정기본값 As String
+    Private 백업설정값 As String
 
-    Private aam As OleDbConnection
-    Private aan As Boolean
+    Private 백업MDB연결 As OleDbConnection
+    Private is복구완료 As Boolean
     ''' <summary>
     ''' Created in code rather than wired up as a WithEvents control; F화면출력 sets it up but leaves it
     ''' hidden.
     ''' </summary>
     Private aap As CheckBox
-    Private aar As String
+    Private 클라우드백업일시 As String
     ''' <summary>
-    ''' Set to True only when the partial-backup dialog is accepted; aat through aax then hold that
+    ''' Set to True only when the partial-backup dialog is accepted; is거래처백업 through isID권한백업 then hold that
     ''' dialog's choices.
     ''' </summary>
     Private is부분백업 As Boolean
-    Private aat As Boolean
-    Private aau As Boolean
-    Private aav As Boolean
-    Private aaw As Boolean
-    Private aax As Boolean
+    Private is거래처백업 As Boolean
+    Private is품목백업 As Boolean
+    Private is사원백업 As Boolean
+    Private is명함백업 As Boolean
+    Private isID권한백업 As Boolean
 
     ''' <summary>
     ''' The password and confirmation boxes and their panel are shown only while compress-password
@@ -72,35 +72,35 @@ Partial Public Class BackupSQL
         XD += STRZERO(cb드라이브.SelectedIndex, 2)
         XD += StrIF(ck백업후저장폴더열기.Checked, ",", " ")
         XD += StrIF(ck압축패스워드입력.Checked, ",", " ")
-        ' Writes only when the value differs from what F화면출력 loaded into aal.
-        If aal <> XD Then cfg(aaj, XD)
+        ' Writes only when the value differs from what F화면출력 loaded into 백업설정값.
+        If 백업설정값 <> XD Then cfg(백업설정키, XD)
         CdUnZipNET1.Dispose()
         CdZipNET1.Dispose()
         ' When no partial backup was chosen, closing closes the OLE DB connection and calls
-        ' F에러리포트, which logs and deletes the file at aah.
+        ' F에러리포트, which logs and deletes the file at 백업MDB파일.
         If is부분백업 = False Then
             Try
-                If aam IsNot Nothing AndAlso aam.State = ConnectionState.Open Then aam.Close()
+                If 백업MDB연결 IsNot Nothing AndAlso 백업MDB연결.State = ConnectionState.Open Then 백업MDB연결.Close()
             Catch ex As Exception
 
             End Try
             F에러리포트("BackupSQL.vb")
         End If
 
-        If aan = True Then x종료 = True
+        If is복구완료 = True Then x종료 = True
     End Sub
 
     Private Sub F에러리포트(ByVal 에러 As String)
         ' The report text starts with the backup file path, then a carriage return and the event
         ' message.
-        util.F에러리포트(aah & "(" & Chr(13) & " " & 에러, "BackupSQL.vb", False)
+        util.F에러리포트(백업MDB파일 & "(" & Chr(13) & " " & 에러, "BackupSQL.vb", False)
         Try
-            If aam IsNot Nothing AndAlso aam.State = ConnectionState.Open Then aam.Close()
+            If 백업MDB연결 IsNot Nothing AndAlso 백업MDB연결.State = ConnectionState.Open Then 백업MDB연결.Close()
 
             ' Deletes the backup file; a failure here is logged again with the exception message.
-            If File.Exists(aah) Then File.Delete(aah)
+            If File.Exists(백업MDB파일) Then File.Delete(백업MDB파일)
         Catch ex As Exception
-            util.F에러리포트(aah & " : backup file delete FAIL" & Chr(13) & "Event Msg:" & 에러 & Chr(13) & "Error Message:" & ex.Message, "BackupSQL.vb", False)
+            util.F에러리포트(백업MDB파일 & " : backup file delete FAIL" & Chr(13) & "Event Msg:" & 에러 & Chr(13) & "Error Message:" & ex.Message, "BackupSQL.vb", False)
         End Try
     End Sub
 
@@ -126,8 +126,8 @@ Partial Public Class BackupSQL
         aap.TabIndex = 40
         aap.Text = "BACKUPEDINV.zip 파일포함"
         aap.Visible = False
-        ' Records the startup path in aag.
-        aag = Application.StartupPath
+        ' Records the startup path in 프로그램폴더.
+        프로그램폴더 = Application.StartupPath
         lb클라우드백업일시.Visible = bt백업.Visible
         bt고속백업.Visible = bt백업.Visible
 
@@ -167,18 +167,18 @@ Partial Public Class BackupSQL
             End Try
         Next
 
-        ' Reads the saved settings under key aaj, falling back to the default aak when nothing is
+        ' Reads the saved settings under key 백업설정키, falling back to the default 백업설정기본값 when nothing is
         ' stored.
-        aal = cfgRead(aaj, aak)
-        If aal = "" Then aal = aak
+        백업설정값 = cfgRead(백업설정키, 백업설정기본값)
+        If 백업설정값 = "" Then 백업설정값 = 백업설정기본값
         ' The saved index is clamped to the last item; with 3 drives, a saved "05" selects index
         ' 2, and with no drives the selection becomes -1.
-        Dim n As Integer = Val(SUBS(aal, 1, 2))
+        Dim n As Integer = Val(SUBS(백업설정값, 1, 2))
         If n <= cb드라이브.Items.Count - 1 Then cb드라이브.SelectedIndex = n Else cb드라이브.SelectedIndex = cb드라이브.Items.Count - 1
 
         ' The third and fourth characters are the flags written in the same positions on close.
-        ck백업후저장폴더열기.Checked = BooIF(SUBS(aal, 3, 1) = ",", True, False)
-        ck압축패스워드입력.Checked = BooIF(SUBS(aal, 4, 1) = ",", True, False)
+        ck백업후저장폴더열기.Checked = BooIF(SUBS(백업설정값, 3, 1) = ",", True, False)
+        ck압축패스워드입력.Checked = BooIF(SUBS(백업설정값, 4, 1) = ",", True, False)
 
         ' Zip and unzip progress and messages from both components go to the same two handlers.
         AddHandler CdZipNET1.ZipMinorStatus, AddressOf S묶음파일상태
@@ -217,7 +217,7 @@ Partial Public Class BackupSQL
         cn.Close()
 
         ' Set only after setup has fully run.
-        aaf = True
+        is화면준비완료 = True
     End Sub
     Private Sub F접속DB정보()
 
@@ -230,7 +230,7 @@ Partial Public Class BackupSQL
         서버연결문 = "Provider=SQLOLEDB;Data Source=" & XDBSOURCE & ";Initial Catalog=" & XDBDATABAS & ";uid=" & s아이디 & ";password=" & s패스워드
         zu = "Provider=SQLOLEDB;Data Source=" & XDBSOURCE & ";Initial Catalog=" & XDBDATABAS & ";uid=" & s아이디 & ";password=" & s패스워드
         ' A Jet provider string that points at the Access backup file path.
-        백업MDB연결문 = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & aah
+        백업MDB연결문 = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & 백업MDB파일
     End Sub
 
     Private Sub bt백업_Click(ByVal 보낸이 As Object, ByVal 인수 As EventArgs) Handles bt백업.Click
@@ -240,7 +240,7 @@ Partial Public Class BackupSQL
         If tb조건부백업암호.Text.ToUpper = "1221" Then
             Dim p As New BackUp일부
             If p.ShowDialog = DialogResult.OK Then
-                is부분백업 = True : aat = p.ck거래처.Checked : aau = p.ck품목.Checked : aav = p.ck사원.Checked : aaw = p.ck명함.Checked : aax = p.ckID및권한설정.Checked
+                is부분백업 = True : is거래처백업 = p.ck거래처.Checked : is품목백업 = p.ck품목.Checked : is사원백업 = p.ck사원.Checked : is명함백업 = p.ck명함.Checked : isID권한백업 = p.ckID및권한설정.Checked
             End If
         End If
 
@@ -263,11 +263,11 @@ Partial Public Class BackupSQL
             With frm
                 .WORK = "NEED.클라우드"
                 If .ShowDialog = DialogResult.OK Then
-                    aar = Format(x서버시계, "yyyy-MM-dd HH:mm:ss")
-                Else : aar = "" : ck클라우드백업.Checked = False : Exit Sub
+                    클라우드백업일시 = Format(x서버시계, "yyyy-MM-dd HH:mm:ss")
+                Else : 클라우드백업일시 = "" : ck클라우드백업.Checked = False : Exit Sub
                 End If
             End With
-            cfg("ck클라우드백업", aar)
+            cfg("ck클라우드백업", 클라우드백업일시)
         Else
             ' Without a cloud copy, the user must confirm with Yes to go on.
             If MsgBox("백업된 데이타로 복구하면 현재 데이타는 사라집니다." & Chr(13) & "계속 진행 하시겠습니까?", MsgBoxStyle.YesNo, msg1) <> MsgBoxResult.Yes Then ck클라우드백업.Checked = False : Exit Sub
@@ -275,10 +275,10 @@ Partial Public Class BackupSQL
         ini.SaveIni()
         Dim cn As New OleDbConnection(config.ConnStr)
         cn.Open() : F작업로그기록(cn, "bt백업_Click", "백업모드 백업 실행", False, "", 0, "LormeLia.exe") : cn.Close()
-        aai = WIN_NOTE & cfgRead("UserDir", "", "")
+        사용자폴더 = WIN_NOTE & cfgRead("UserDir", "", "")
         ' When the hidden checkbox is on and the zip exists, only that archive is handled and no
         ' database copy takes place.
-        If aap.Checked = True AndAlso File.Exists(aai & "\BACKUPEDINV.zip") = True Then
+        If aap.Checked = True AndAlso File.Exists(사용자폴더 & "\BACKUPEDINV.zip") = True Then
             F전자계산서백업복구()  '단순압축해제
             ck클라우드백업.Checked = False : Exit Sub
         End If
@@ -355,7 +355,7 @@ Partial Public Class BackupSQL
 
             ' An existing Access file is reused; the catalog is created only when the file is
             ' missing.
-            If Not File.Exists(aah) Then
+            If Not File.Exists(백업MDB파일) Then
                 진행단계문 = "-----'Backup화일 New Create SUCCESS:"
                 ad.Create(백업MDB연결문)
 

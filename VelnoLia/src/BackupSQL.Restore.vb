@@ -62,9 +62,9 @@ Partial Public Class BackupSQL
             Exit Sub
         End If
 
-        ' aah names the file expected after unpacking; without it there is nothing to restore.
-        If File.Exists(aah) = False Then
-            MsgBox(aah + "  화일을 찾을수 없습니다.")
+        ' 백업MDB파일 names the file expected after unpacking; without it there is nothing to restore.
+        If File.Exists(백업MDB파일) = False Then
+            MsgBox(백업MDB파일 + "  화일을 찾을수 없습니다.")
             F버튼비활성화(True)
             Exit Sub
         End If
@@ -301,15 +301,15 @@ Partial Public Class BackupSQL
         End If
 
 
-        ' Either answer sets the normal-exit flag and aan; only Yes also queues activ.exe to be
+        ' Either answer sets the normal-exit flag and is복구완료; only Yes also queues activ.exe to be
         ' run after the program exits.
         If MsgBox("자료복구가 완료되었습니다." + vbCrLf + "프로그램을 다시 실행하시겠습니까?", MsgBoxStyle.YesNo, "자료복구완료후처리작업") = MsgBoxResult.Yes Then
             Call MainUt.F정상종료플래그(True)
             config.x메인종료및외부실행요청문 = "\activ.exe" ''종료후 재실행하라는 명령문 가동
-            aan = True
+            is복구완료 = True
         Else
             Call MainUt.F정상종료플래그(True)
-            aan = True
+            is복구완료 = True
         End If
         Me.Invoke(New MethodInvoker(AddressOf F복구종료))
 
@@ -413,7 +413,7 @@ Partial Public Class BackupSQL
     Private Sub cb드라이브_SelectedIndexChanged(ByVal a As Object, ByVal b As EventArgs) Handles cb드라이브.SelectedIndexChanged
         ' Swaps the first two characters, the drive letter and colon, of both paths: "C:\Backup\"
         ' with drive "D:" becomes "D:\Backup\".
-        If Not aaf Then Exit Sub
+        If Not is화면준비완료 Then Exit Sub
         lb백업폴더.Text = util.drLEFT(cb드라이브.Text, 2) + util.SUBS(lb백업폴더.Text, 3, 10000000)
         dlg백업폴더.SelectedPath = util.drLEFT(cb드라이브.Text, 2) + util.SUBS(dlg백업폴더.SelectedPath, 3, 10000000)
     End Sub

@@ -19,8 +19,8 @@ Partial Public Class BackupSQL
         pbarSUB.Value = 0
 
         'DBNEW
-        aam = New OleDbConnection(백업MDB연결문)
-        aam.Open()
+        백업MDB연결 = New OleDbConnection(백업MDB연결문)
+        백업MDB연결.Open()
 
         Dim cmdINSERT As OleDbCommand = Nothing
         Dim i, j As Integer
@@ -46,7 +46,7 @@ Partial Public Class BackupSQL
                 apos_IN = SUBS(apos_IN, 1, j) & CR & "(?," & SUBS(apos_IN, j + 1, 10000000)
             End If
 
-            cmdINSERT = aam.CreateCommand
+            cmdINSERT = 백업MDB연결.CreateCommand
 
             cmdINSERT.CommandText = STRT(apos_IN, TNAME.ToLower, tname_SELECT)
 
@@ -65,35 +65,35 @@ Partial Public Class BackupSQL
 
             If is부분백업 Then '전체백업
                 ' Every table starts with a full SELECT, so a branch below only matters when it
-                ' swaps in a WHERE clause: OCSCUSTOMER__POINT without aax, and OCSCUSTOMER and
-                ' OCSCUSTOMER__NUMBER without aau.
+                ' swaps in a WHERE clause: OCSCUSTOMER__POINT without isID권한백업, and OCSCUSTOMER and
+                ' OCSCUSTOMER__NUMBER without is품목백업.
                 zx = "SELECT * FROM " & tname_SELECT
                 If tname_SELECT = "OCSCUSTOMER__POINT" Then
-                    If aax Then
+                    If isID권한백업 Then
                         zx = "SELECT * FROM " & tname_SELECT
                     Else
                         zx = "SELECT * FROM " & tname_SELECT & " WHERE MEMORYKEY<>''"
                     End If
                 ElseIf tname_SELECT = "OMRREPORTPIC" Then
-                    If aat Then
+                    If is거래처백업 Then
                         zx = "SELECT * FROM " & tname_SELECT
                     End If
                 ElseIf tname_SELECT = "OCSCUSTOMER" Then
-                    If aau Then
+                    If is품목백업 Then
                         zx = "SELECT * FROM " & tname_SELECT
                     Else
                         zx = "SELECT * FROM " & tname_SELECT & " WHERE ISNULL(id,'')<>''"
                     End If
                 ElseIf tname_SELECT = "OBADEBTBINDING" Then
-                    If aav Then
+                    If is사원백업 Then
                         zx = "SELECT * FROM " & tname_SELECT
                     End If
                 ElseIf tname_SELECT = "OCSDEPTCODE" Then
-                    If aaw Then
+                    If is명함백업 Then
                         zx = "SELECT * FROM " & tname_SELECT
                     End If
                 ElseIf tname_SELECT = "OCSCUSTOMER__NUMBER" Then
-                    If aau Then
+                    If is품목백업 Then
                         zx = "SELECT * FROM " & tname_SELECT
                     Else
                         ' Keeps only number rows whose OCSCUSTOMER owner has a non-empty ID.
@@ -124,8 +124,8 @@ Partial Public Class BackupSQL
                 ck클라우드백업.Checked = False
 
                 cmdINSERT.Dispose()
-                aam.Close()
-                aam.Dispose()
+                백업MDB연결.Close()
+                백업MDB연결.Dispose()
                 Exit Sub
             End Try
 
@@ -174,8 +174,8 @@ Partial Public Class BackupSQL
             lb퍼센트.Text = TRA(pBar.Value / pBar.Maximum * 100, "0", "%", -1, -1)
         Next
         cmdINSERT.Dispose()
-        aam.Close()
-        aam.Dispose()
+        백업MDB연결.Close()
+        백업MDB연결.Dispose()
 
         If err_YN Then
             MsgBox("오류가 발생하였습니다", MsgBoxStyle.OkOnly)

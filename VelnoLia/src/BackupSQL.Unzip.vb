@@ -130,7 +130,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
         End If
         ' 파일 삭제
         Dim di임시mdb As New IO.DirectoryInfo(XDIR임시MDB)
-        ' Gathers full paths of the old database files in XDIR임시MDB and the diagram files in aag,
+        ' Gathers full paths of the old database files in XDIR임시MDB and the diagram files in 프로그램폴더,
         ' so that they are all deleted before the new archives are unpacked into those folders.
         Dim al As New ArrayList
         Dim i As Integer
@@ -169,7 +169,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
         ' 다이어그램한번 만드면 마지막 생성 테이블이 엉키는 경우가 있음
         ' 다이어그램 기존 파일 삭제후 작업하는 것으로 변경
 
-        Dim di다이어그램 As New IO.DirectoryInfo(aag)
+        Dim di다이어그램 As New IO.DirectoryInfo(프로그램폴더)
 
         For Each fi In di다이어그램.GetFiles("닥터전용다이어그램.mdb")
             al.Add(fi.FullName)
@@ -217,9 +217,9 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
 
         ' 다이어그램
         CdUnZipNET1.Filespec = "닥터전용다이어그램.zip"
-        ' The diagram archive is unpacked into aag. The function's return value depends only on
+        ' The diagram archive is unpacked into 프로그램폴더. The function's return value depends only on
         ' the earlier steps.
-        CdUnZipNET1.Destination = aag
+        CdUnZipNET1.Destination = 프로그램폴더
 
         CdUnZipNET1.ActionDZ = CDUnZipNET.DUZACTION.DUZ_ExtractSpecified
 
@@ -254,13 +254,13 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
     Private Sub 백업화일생성()
         Dim cmd2003 As System.Data.OleDb.OleDbCommand
 
-        aam = New System.Data.OleDb.OleDbConnection(백업MDB연결문)
-        aam.Open()
+        백업MDB연결 = New System.Data.OleDb.OleDbConnection(백업MDB연결문)
+        백업MDB연결.Open()
         Try
 
         Dim EXSchemaTable As DataTable
 
-        EXSchemaTable = aam.GetOleDbSchemaTable( _
+        EXSchemaTable = 백업MDB연결.GetOleDbSchemaTable( _
         Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
 
 
@@ -270,7 +270,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             tbl = EXSchemaTable.Rows(i).ItemArray(2)
             zx = "Drop Table " & tbl
             진행단계문 = zx
-            cmd2003 = New System.Data.OleDb.OleDbCommand(zx, aam)
+            cmd2003 = New System.Data.OleDb.OleDbCommand(zx, 백업MDB연결)
             Try
                 cmd2003.ExecuteNonQuery()
             Finally
@@ -289,7 +289,7 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             zx = DBCreate.DBCreate1(tb, True)
             zx = STRT(zx, "테이블생성>>테이블3" & tb, "테이블생성>>테이블3" & ta)
             진행단계문 = zx
-            cmd2003 = New System.Data.OleDb.OleDbCommand(zx, aam)
+            cmd2003 = New System.Data.OleDb.OleDbCommand(zx, 백업MDB연결)
             Try
                 cmd2003.ExecuteNonQuery()
             Finally
@@ -297,12 +297,12 @@ Partial Public Class BackupSQL : Inherits System.Windows.Forms.Form
             End Try
         Next
         Finally
-            aam.Close()
+            백업MDB연결.Close()
         End Try
     End Sub
     ''' <summary>
     ''' Runs the same drop-then-create sequence on 서버연결문 using the items in 재생성테이블목록, and passes False to
-    ''' DBCreate1. The connection is local to this method rather than kept in aam.
+    ''' DBCreate1. The connection is local to this method rather than kept in 백업MDB연결.
     ''' </summary>
     Private Sub xDB바로생성을위한테이블생성()
         Dim cm As System.Data.OleDb.OleDbCommand
