@@ -15,29 +15,29 @@ Public Class C매장재고
     ''' are split into twelve CUST_WAMT01..CUST_WAMT12 columns.
     ''' </summary>
     Public ddate조건 As String = "", pis월별재고산출 As Boolean
-    Private abga As Dr_Web
+    Private 웹Dr As Dr_Web
     Public cReturn(3) As Decimal
 
     ''' <summary>
     ''' 전표표 holds the loaded transaction rows, 박스1재고표 the box type 1 stock rows and 박스2재고표 the box type
-    ''' 2 rows. abge and abgf are set by the Fis… checks, and abgf gates F지점목록준비.
+    ''' 2 rows. is박스이월재고칼럼 and is월초정미칼럼 are set by the Fis… checks, and is월초정미칼럼 gates F지점목록준비.
     ''' </summary>
-    Private 전표표 As New DataTable, 박스1재고표 As DataTable, 박스2재고표 As DataTable, abge As Boolean, abgf As Boolean
+    Private 전표표 As New DataTable, 박스1재고표 As DataTable, 박스2재고표 As DataTable, is박스이월재고칼럼 As Boolean, is월초정미칼럼 As Boolean
     ''' <summary>
-    ''' abgh supplies the ITEMCODE filter list, and abgi is searched by item code for ITEMGROUP and
-    ''' BRATE. abgj is the sheet that gets restyled, and abgk resolves column positions by name.
+    ''' 품목표 supplies the ITEMCODE filter list, and 품목뷰 is searched by item code for ITEMGROUP and
+    ''' BRATE. 품목시트 is the sheet that gets restyled, and fp품목유틸 resolves column positions by name.
     ''' </summary>
-    Private abgg As Boolean, abgh As DataTable, abgi As DataView, abgj As FarPoint.Win.Spread.SheetView, abgk As fp유틸
+    Private is지점박스환산칼럼 As Boolean, 품목표 As DataTable, 품목뷰 As DataView, 품목시트 As FarPoint.Win.Spread.SheetView, fp품목유틸 As fp유틸
     ''' <summary>
-    ''' 지점코드목록 is the comma list of branch codes, abgn flags used config slots, and abgo/abgp/abgq are
+    ''' 지점코드목록 is the comma list of branch codes, abgn flags used config slots, and 월초정미제목/박스이월재고제목/지점박스환산제목 are
     ''' the stacked header captions for the three branch columns.
     ''' </summary>
-    Private 지점코드목록 As String, abgm As String, abgn(400) As Boolean, abgo As String, abgp As String, abgq As String
+    Private 지점코드목록 As String, 지점품목쿼리 As String, abgn(400) As Boolean, 월초정미제목 As String, 박스이월재고제목 As String, 지점박스환산제목 As String
     ''' <summary>
-    ''' 지점순서 fixes branch order for every text segment, abgs collects item groups, abgt is an extra
-    ''' SQL filter clause, and abgu/abgv are comma lists matched against CUST and CUST2.
+    ''' 지점순서 fixes branch order for every text segment, 품목그룹목록 collects item groups, 품목조건절 is an extra
+    ''' SQL filter clause, and 지점CUST목록/지점CUST2목록 are comma lists matched against CUST and CUST2.
     ''' </summary>
-    Private 지점순서 As New ArrayList, abgs As New ArrayList, abgt As String, abgu As String, abgv As String
+    Private 지점순서 As New ArrayList, 품목그룹목록 As New ArrayList, 품목조건절 As String, 지점CUST목록 As String, 지점CUST2목록 As String
 
     Public Sub New()
     End Sub
@@ -56,13 +56,13 @@ Public Class C매장재고
     ''' sum. cReturn(0) stays 0.
     ''' </summary>
     Public Sub New(ByVal pConn As System.Data.OleDb.OleDbConnection, ByVal itemcode As Integer, ByVal p지점() As Integer, Optional ByVal is박스재고 As Boolean = False)
-        abgt = " AND ITEMCODE IN (" & CStr(itemcode) & ") "
+        품목조건절 = " AND ITEMCODE IN (" & CStr(itemcode) & ") "
         지점순서 = New ArrayList
         For Each j As Integer In p지점
             If j > 0 Then 지점순서.Add(j)
         Next
         If 지점순서.Count = 0 Then Exit Sub
-        abgu = Join(지점순서.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
+        지점CUST목록 = Join(지점순서.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : 지점CUST2목록 = 지점CUST목록
 
         Me.new이월재고호출(pConn, False, 1) : Me.new재고전표처리(pConn)
         If is박스재고 Then Me.new이월재고호출(pConn, False, 2) : Me.new재고전표처리(pConn, 2)
@@ -81,27 +81,27 @@ Public Class C매장재고
     ''' is박스재고 reads the box type 2 stock instead.
     ''' </summary>
     Public Sub New(ByVal oDr As Dr_Web, ByVal pDT품목 As DataTable, ByVal p지점 As ArrayList, Optional ByVal is박스재고 As Boolean = False)
-        abga = oDr
-        abgh = pDT품목
+        웹Dr = oDr
+        품목표 = pDT품목
         지점순서 = New ArrayList
         For Each j As Object In p지점
             If Util.NullToNum(j) > 0 Then 지점순서.Add(CInt(j))
         Next
         If 지점순서.Count = 0 Then Exit Sub
-        abgu = Join(지점순서.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : abgv = abgu
+        지점CUST목록 = Join(지점순서.ToArray().Select(Function(o) CStr(o)).ToArray(), ",") : 지점CUST2목록 = 지점CUST목록
 
         Dim c코드 As String = IIf(pDT품목.Columns.Contains("ITEMCODE"), "ITEMCODE", "FITEMCODE")
-        abgt = ""
+        품목조건절 = ""
         If pDT품목.Columns.Contains(c코드) AndAlso pDT품목.Rows.Count > 0 AndAlso is재고조건처리(pDT품목.Rows.Count) Then
-            abgt = " AND ITEMCODE IN ("
+            품목조건절 = " AND ITEMCODE IN ("
             For Each r As DataRow In pDT품목.Rows
-                abgt += CStr(Util.NullToNum(r(c코드))) & ","
+                품목조건절 += CStr(Util.NullToNum(r(c코드))) & ","
             Next
-            abgt = Util.drLEFT(abgt, abgt.Length - 1) & ") "
+            품목조건절 = Util.drLEFT(품목조건절, 품목조건절.Length - 1) & ") "
         End If
 
         Dim c As Integer = IIf(is박스재고, 2, 1)
-        Me.new이월재고호출(abga.Conn, False, c) : Me.new재고전표처리(abga.Conn, c)
+        Me.new이월재고호출(웹Dr.Conn, False, c) : Me.new재고전표처리(웹Dr.Conn, c)
         If Not pDT품목.Columns.Contains("매장재고") Or Not pDT품목.Columns.Contains(c코드) Then Exit Sub
         For Each r As DataRow In pDT품목.Rows
             Dim v As Decimal = 0
@@ -118,12 +118,12 @@ Public Class C매장재고
     ''' date (empty for none). The stock is loaded at once when the sheet has a branch column.
     ''' </summary>
     Public Sub New(ByVal pDT품목 As DataTable, ByVal lstItem As FarPoint.Win.Spread.SheetView, ByVal f As fp유틸, Optional ByVal p일자 As String = "")
-        abgh = pDT품목
-        abgi = New DataView(pDT품목)
-        abgi.RowStateFilter = DataViewRowState.CurrentRows
-        abgi.Sort = "ITEMCODE"
-        abgj = lstItem
-        abgk = f
+        품목표 = pDT품목
+        품목뷰 = New DataView(pDT품목)
+        품목뷰.RowStateFilter = DataViewRowState.CurrentRows
+        품목뷰.Sort = "ITEMCODE"
+        품목시트 = lstItem
+        fp품목유틸 = f
         ddate조건 = p일자
         Fis지점재고항목()
         Fis지점박스재고항목()
@@ -161,11 +161,11 @@ Public Class C매장재고
     End Function
 
     ''' <summary>
-    ''' Runs only when the branch column exists (abgf) and there are item rows. abgo/abgp/abgq are
+    ''' Runs only when the branch column exists (is월초정미칼럼) and there are item rows. 월초정미제목/박스이월재고제목/지점박스환산제목 are
     ''' rebuilt only when at least one branch is found.
     ''' </summary>
     Private Sub F지점목록준비()
-        If Not abgf Or CInt(abgh.Rows.Count) = 0 Then Exit Sub
+        If Not is월초정미칼럼 Or CInt(품목표.Rows.Count) = 0 Then Exit Sub
         Dim i As Integer, ido As Integer, icnt As Integer
         Dim scfgread As String, ic As Integer
         Dim oda As System.Data.OleDb.OleDbDataAdapter
@@ -174,16 +174,16 @@ Public Class C매장재고
 
         ' When there are too many items the ITEMCODE IN list is dropped, so the queries cover all
         ' items instead of carrying a very long list.
-        If CInt(abgh.Rows.Count) = 0 OrElse Not is재고조건처리(CInt(abgh.Rows.Count)) Then
-            abgt = ""
+        If CInt(품목표.Rows.Count) = 0 OrElse Not is재고조건처리(CInt(품목표.Rows.Count)) Then
+            품목조건절 = ""
         Else
-            abgt = " AND ITEMCODE IN ("
-            For i = 0 To CInt(abgh.Rows.Count) - 1
-                abgt += abgh.Rows.Item(i).Item("ITEMCODE") & ","
+            품목조건절 = " AND ITEMCODE IN ("
+            For i = 0 To CInt(품목표.Rows.Count) - 1
+                품목조건절 += 품목표.Rows.Item(i).Item("ITEMCODE") & ","
             Next
             ' Drops the trailing comma: " AND ITEMCODE IN (3,8," becomes " AND ITEMCODE IN (3,8)
             ' ".
-            abgt = Util.drLEFT(abgt, abgt.Length - 1) & ") "
+            품목조건절 = Util.drLEFT(품목조건절, 품목조건절.Length - 1) & ") "
         End If
 
         ' The config value starts with a three-character count, followed by three-character slot
@@ -194,7 +194,7 @@ Public Class C매장재고
 
 
         지점순서 = New ArrayList
-        지점코드목록 = "" : abgu = "" : abgv = ""
+        지점코드목록 = "" : 지점CUST목록 = "" : 지점CUST2목록 = ""
 
         For i = 1 To ic
             ido = Val(Util.SUBS(scfgread, (4 + (3 * i) - 3), 3))
@@ -204,40 +204,40 @@ Public Class C매장재고
                 If OUTARR(ido) > 0 Then
                     abgn(ido) = True
                     지점코드목록 += CStr(OUTARR(ido)) & ","
-                    abgu += CStr(OUTARR(ido)) & ","
-                    abgv += CStr(OUTARR(ido)) & ","
+                    지점CUST목록 += CStr(OUTARR(ido)) & ","
+                    지점CUST2목록 += CStr(OUTARR(ido)) & ","
                     지점순서.Add(OUTARR(ido))
                 End If
             End If
         Next
-        ' With no branch found, abgf is cleared and nothing is loaded.
+        ' With no branch found, is월초정미칼럼 is cleared and nothing is loaded.
         If 지점순서.Count > 0 Then
-            지점코드목록 = Util.drLEFT(지점코드목록, 지점코드목록.Length - 1) : abgu = Util.drLEFT(abgu, abgu.Length - 1) : abgv = Util.drLEFT(abgv, abgv.Length - 1)
+            지점코드목록 = Util.drLEFT(지점코드목록, 지점코드목록.Length - 1) : 지점CUST목록 = Util.drLEFT(지점CUST목록, 지점CUST목록.Length - 1) : 지점CUST2목록 = Util.drLEFT(지점CUST2목록, 지점CUST2목록.Length - 1)
 
             oConn = New System.Data.OleDb.OleDbConnection(ConnStr) : oConn.Open()
             Try
 
-            abgm = "SELECT ITEMCODE, CUST, PICEA, PICE_B, PICE_E FROM cust_item WHERE CUST IN (" + 지점코드목록 + ")"
-            oda = New System.Data.OleDb.OleDbDataAdapter(abgm, oConn)
+            지점품목쿼리 = "SELECT ITEMCODE, CUST, PICEA, PICE_B, PICE_E FROM cust_item WHERE CUST IN (" + 지점코드목록 + ")"
+            oda = New System.Data.OleDb.OleDbDataAdapter(지점품목쿼리, oConn)
             dtd = New DataTable() : oda.Fill(dtd)
             dtd.DefaultView.Sort = "CUST"
 
             ' Each caption is a run of fixed-width pieces, one per branch in 지점순서 order, so each
             ' piece sits over the same-width cell segment built by the value functions. A blank
             ' PICEA falls back to PICE_B, and the box-converted piece is 5 wider.
-            abgo = "" : abgp = "" : abgq = ""
+            월초정미제목 = "" : 박스이월재고제목 = "" : 지점박스환산제목 = ""
             For i = 0 To CInt(지점순서.Count - 1)
                 ic = dtd.DefaultView.Find(지점순서.Item(i))
                 If ic > -1 Then
                     With dtd.DefaultView.Item(ic)
                         If Util.NullToStr(.Item("PICEA")).Trim.Length > 0 Then
-                            abgo += Util.prtRSPACE(.Item("PICEA"), xxPICEA.Length)
-                            abgp += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
-                            abgq += Util.prtRSPACE(.Item("PICE_E"), 5 + xxPICEA.Length)
+                            월초정미제목 += Util.prtRSPACE(.Item("PICEA"), xxPICEA.Length)
+                            박스이월재고제목 += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
+                            지점박스환산제목 += Util.prtRSPACE(.Item("PICE_E"), 5 + xxPICEA.Length)
                         Else
-                            abgo += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
-                            abgp += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
-                            abgq += Util.prtRSPACE(.Item("PICE_E"), 5 + xxPICEA.Length)
+                            월초정미제목 += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
+                            박스이월재고제목 += Util.prtRSPACE(.Item("PICE_B"), xxPICEA.Length)
+                            지점박스환산제목 += Util.prtRSPACE(.Item("PICE_E"), 5 + xxPICEA.Length)
                         End If
                     End With
                 End If
@@ -247,48 +247,48 @@ Public Class C매장재고
             ' only when the box column exists.
             Me.new이월재고호출(oConn, False, 1)
             Me.new재고전표처리(oConn)
-            If abge Then Me.new이월재고호출(oConn, False, 2) : Me.new재고전표처리(oConn, 2)
+            If is박스이월재고칼럼 Then Me.new이월재고호출(oConn, False, 2) : Me.new재고전표처리(oConn, 2)
             Finally
                 oConn.Close()
             End Try
         Else
-            abgf = False
+            is월초정미칼럼 = False
         End If
     End Sub
 
     ''' <summary>
-    ''' The result also sets abgf, which F지점목록준비 needs to be true before it does any work.
+    ''' The result also sets is월초정미칼럼, which F지점목록준비 needs to be true before it does any work.
     ''' </summary>
     Public Function Fis지점재고항목() As Boolean
         Dim icol As Integer
-        icol = HSCAN(abgj, "월초정미")
+        icol = HSCAN(품목시트, "월초정미")
         If icol > -1 Then
-            abgf = True : abgj.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
+            is월초정미칼럼 = True : 품목시트.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
         Else
-            abgf = False
+            is월초정미칼럼 = False
         End If
-        Return abgf
+        Return is월초정미칼럼
     End Function
     Public Function Fis지점박스재고항목() As Boolean
         Dim icol As Integer
-        icol = HSCAN(abgj, "박스이월재고")
+        icol = HSCAN(품목시트, "박스이월재고")
         If icol > -1 Then
-            abge = True : abgj.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
+            is박스이월재고칼럼 = True : 품목시트.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
         Else
-            abge = False
+            is박스이월재고칼럼 = False
         End If
-        Return abge
+        Return is박스이월재고칼럼
     End Function
 
     Public Function Fis지점박스환산항목() As Boolean
         Dim icol As Integer
-        icol = HSCAN(abgj, "지점별박스환산재고")
+        icol = HSCAN(품목시트, "지점별박스환산재고")
         If icol > -1 Then
-            abgg = True : abgj.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
+            is지점박스환산칼럼 = True : 품목시트.Columns(icol).Font = New Font("돋음체", 9, FontStyle.Regular)
         Else
-            abgg = False
+            is지점박스환산칼럼 = False
         End If
-        Return abgg
+        Return is지점박스환산칼럼
     End Function
 
 
@@ -298,43 +298,43 @@ Public Class C매장재고
     ''' </summary>
     Public Sub F지점재고헤더변경()
         Dim f10 As Font, cst As FarPoint.Win.Spread.CellType.TextCellType
-        If abgo <> "" Then
+        If 월초정미제목 <> "" Then
             f10 = New Font("돋음체", 9, FontStyle.Regular)
             cst = New FarPoint.Win.Spread.CellType.TextCellType() : cst.WordWrap = True
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("월초정미", True, True)).Font = f10
-            abgj.Columns(abgk.pos("지점", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-            abgj.Columns(abgk.pos("월초정미", True, True)).Font = f10
-            abgj.Columns(abgk.pos("월초정미", True, True)).CellType = cst
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("월초정미", True, True)).Text = abgo
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("지점", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("월초정미", True, True)).Font = f10
+            품목시트.Columns(fp품목유틸.pos("지점", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            품목시트.Columns(fp품목유틸.pos("월초정미", True, True)).Font = f10
+            품목시트.Columns(fp품목유틸.pos("월초정미", True, True)).CellType = cst
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("월초정미", True, True)).Text = 월초정미제목
         End If
     End Sub
 
     Public Sub F지점박스재고헤더변경()
         Dim f10 As Font, cst As FarPoint.Win.Spread.CellType.TextCellType
-        If abgp <> "" Then
+        If 박스이월재고제목 <> "" Then
             f10 = New Font("돋음체", 9, FontStyle.Regular)
             cst = New FarPoint.Win.Spread.CellType.TextCellType() : cst.WordWrap = True
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스_이월재고", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("박스이월재고", True, True)).Font = f10
-            abgj.Columns(abgk.pos("지점_박스_이월재고", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-            abgj.Columns(abgk.pos("박스이월재고", True, True)).Font = f10
-            abgj.Columns(abgk.pos("박스이월재고", True, True)).CellType = cst
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("박스이월재고", True, True)).Text = abgp
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("지점_박스_이월재고", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("박스이월재고", True, True)).Font = f10
+            품목시트.Columns(fp품목유틸.pos("지점_박스_이월재고", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            품목시트.Columns(fp품목유틸.pos("박스이월재고", True, True)).Font = f10
+            품목시트.Columns(fp품목유틸.pos("박스이월재고", True, True)).CellType = cst
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("박스이월재고", True, True)).Text = 박스이월재고제목
         End If
     End Sub
 
     Public Sub F지점박스환산헤더변경()
         Dim f10 As Font, cst As FarPoint.Win.Spread.CellType.TextCellType
-        If abgq <> "" Then
+        If 지점박스환산제목 <> "" Then
             f10 = New Font("돋음체", 9, FontStyle.Regular)
             cst = New FarPoint.Win.Spread.CellType.TextCellType() : cst.WordWrap = True
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스환산", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스환산", True, True)).Font = f10
-            abgj.Columns(abgk.pos("지점_박스환산", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-            abgj.Columns(abgk.pos("지점_박스환산", True, True)).Font = f10
-            abgj.Columns(abgk.pos("지점_박스환산", True, True)).CellType = cst
-            abgj.ColumnHeader.Cells.Item(0, abgk.pos("지점_박스환산", True, True)).Text = abgq
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("지점_박스환산", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("지점_박스환산", True, True)).Font = f10
+            품목시트.Columns(fp품목유틸.pos("지점_박스환산", True, True)).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+            품목시트.Columns(fp품목유틸.pos("지점_박스환산", True, True)).Font = f10
+            품목시트.Columns(fp품목유틸.pos("지점_박스환산", True, True)).CellType = cst
+            품목시트.ColumnHeader.Cells.Item(0, fp품목유틸.pos("지점_박스환산", True, True)).Text = 지점박스환산제목
         End If
     End Sub
 
@@ -348,8 +348,8 @@ Public Class C매장재고
         Dim i As Integer, idx As Integer, idx2 As Integer
 
         For i = 0 To CInt(지점순서.Count - 1)
-            idx = abgi.Find(itemcode)
-            If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
+            idx = 품목뷰.Find(itemcode)
+            If idx > -1 AndAlso Util.NullToNum(품목뷰.Item(idx).Item("ITEMGROUP")) = 99 Then
                 If is박스환산 Then
                     strrr = Util.RSPACE(Ea2Box(0, 0, False, 0, 0, False), 5 + xxPICEA.Length)
                 Else
@@ -364,8 +364,8 @@ Public Class C매장재고
                 With 박스1재고표.DefaultView.Item(idx2)
                     If is박스환산 Then
                         ' The box form converts the quantity with the item's BRATE through Ea2Box
-                        ' and pads it 5 wider than the plain form, matching abgq's piece width.
-                        strrr = Util.RSPACE(Ea2Box(abgi.Item(idx).Item("BRATE"), Util.NullToNum(.Item("WAMT")), False, 0, 0, False), 5 + xxPICEA.Length)
+                        ' and pads it 5 wider than the plain form, matching 지점박스환산제목's piece width.
+                        strrr = Util.RSPACE(Ea2Box(품목뷰.Item(idx).Item("BRATE"), Util.NullToNum(.Item("WAMT")), False, 0, 0, False), 5 + xxPICEA.Length)
                     Else
                         strrr = Util.TRA(Util.NullToNum(.Item("WAMT")), xxPICEA, "", -1, -1)
                     End If
@@ -391,8 +391,8 @@ zzSkipAll:
         Dim i As Integer, idx As Integer, idx2 As Integer
 
         For i = 0 To CInt(지점순서.Count - 1)
-            idx = abgi.Find(itemcode)
-            If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
+            idx = 품목뷰.Find(itemcode)
+            If idx > -1 AndAlso Util.NullToNum(품목뷰.Item(idx).Item("ITEMGROUP")) = 99 Then
                 strrr = Util.TRA(0, xxPICEA, "", -1, -1)
                 GoTo zzSkipAll
             End If
@@ -419,8 +419,8 @@ zzSkipAll:
 
 
         For i = 0 To CInt(지점순서.Count - 1)
-            idx = abgi.Find(itemcode)
-            If idx > -1 AndAlso Util.NullToNum(abgi.Item(idx).Item("ITEMGROUP")) = 99 Then
+            idx = 품목뷰.Find(itemcode)
+            If idx > -1 AndAlso Util.NullToNum(품목뷰.Item(idx).Item("ITEMGROUP")) = 99 Then
                 decR = 0
                 GoTo zzSkipAll
             End If
@@ -446,35 +446,35 @@ zzSkipAll:
     ''' </summary>
     Public Function F지점현재고산출(ByVal conn As System.Data.OleDb.OleDbConnection, Optional ByVal pCUST조건 As String = "")
         If pCUST조건 <> "" Then
-            abgt = "" : abgu = pCUST조건 : abgv = pCUST조건
+            품목조건절 = "" : 지점CUST목록 = pCUST조건 : 지점CUST2목록 = pCUST조건
             GoTo zzSkip
         End If
         Dim i As Integer, str As String, dr As DataRow
 
-        지점순서 = New ArrayList : abgs = New ArrayList
+        지점순서 = New ArrayList : 품목그룹목록 = New ArrayList
 
         For i = 0 To CInt(박스1재고표.Rows.Count - 1)
             dr = 박스1재고표.Rows.Item(i)
             ' IndexOf keeps each branch and item group once, in first-seen order, and that order
             ' becomes the segment order in the value functions.
             If 지점순서.IndexOf(dr.Item("CUST")) = -1 Then 지점순서.Add(dr.Item("CUST"))
-            If abgs.IndexOf(dr.Item("ITEMGROUP")) = -1 Then abgs.Add(dr.Item("ITEMGROUP"))
+            If 품목그룹목록.IndexOf(dr.Item("ITEMGROUP")) = -1 Then 품목그룹목록.Add(dr.Item("ITEMGROUP"))
             dr = Nothing
         Next
-        abgt = "" : abgu = "" : abgv = ""
+        품목조건절 = "" : 지점CUST목록 = "" : 지점CUST2목록 = ""
         For i = 0 To CInt(지점순서.Count - 1)
-            abgu += 지점순서.Item(i) & ","
-            abgv += 지점순서.Item(i) & ","
+            지점CUST목록 += 지점순서.Item(i) & ","
+            지점CUST2목록 += 지점순서.Item(i) & ","
         Next
-        If abgs.Count > 0 Then
-            abgt = " AND ITEMGROUP IN ("
-            For i = 0 To abgs.Count - 1
-                abgt += abgs.Item(i) & ","
+        If 품목그룹목록.Count > 0 Then
+            품목조건절 = " AND ITEMGROUP IN ("
+            For i = 0 To 품목그룹목록.Count - 1
+                품목조건절 += 품목그룹목록.Item(i) & ","
             Next i
-            abgt = Util.drLEFT(abgt, abgt.Length - 1) & ")"
+            품목조건절 = Util.drLEFT(품목조건절, 품목조건절.Length - 1) & ")"
         End If
-        str = Util.drLEFT(abgu, abgu.Length - 1)
-        abgu = str : abgv = str
+        str = Util.drLEFT(지점CUST목록, 지점CUST목록.Length - 1)
+        지점CUST목록 = str : 지점CUST2목록 = str
 zzSkip:
         ' Adding the search columns to a table that already has them raises a duplicate-column
         ' error, so each table can pass through here only once.
@@ -524,15 +524,15 @@ zzSkip:
             xm += " AND ITEMGROUP <> '31'"
         End If
 
-        ' The Util.STRT call in the SQL below rewrites " AND " in abgt to " AND A.", so the filter
+        ' The Util.STRT call in the SQL below rewrites " AND " in 품목조건절 to " AND A.", so the filter
         ' refers to the aliased subquery's columns.
-        If abgt <> "" Then str박스환산 = " AND A.ITEMCODE > 0" + str박스환산
+        If 품목조건절 <> "" Then str박스환산 = " AND A.ITEMCODE > 0" + str박스환산
 
-        If abgu <> "" Then
-            str박스환산 = str박스환산 & " AND A.CUST IN (" & abgu & ") "
+        If 지점CUST목록 <> "" Then
+            str박스환산 = str박스환산 & " AND A.CUST IN (" & 지점CUST목록 & ") "
         End If
 
-        sql = "SELECT A.CUST, A.ITEMCODE, A.ITEMGROUP, A.WAMT FROM (SELECT * FROM custstock" & xm & " AND YY = '" & stry & "') A WHERE 1 = 1" & Util.STRT(abgt, " AND ", " AND A.") & " " & str박스환산 & " ORDER BY A.CUST, A.ITEMCODE"
+        sql = "SELECT A.CUST, A.ITEMCODE, A.ITEMGROUP, A.WAMT FROM (SELECT * FROM custstock" & xm & " AND YY = '" & stry & "') A WHERE 1 = 1" & Util.STRT(품목조건절, " AND ", " AND A.") & " " & str박스환산 & " ORDER BY A.CUST, A.ITEMCODE"
 
         oda = New System.Data.OleDb.OleDbDataAdapter(sql, a)
         ' The previous table is discarded, including one passed to the constructor, and the new
@@ -548,7 +548,7 @@ zzSkip:
     ''' An empty customer list yields an empty transaction table, so new재고전표처리 adds nothing.
     ''' </summary>
     Private Sub 지점전표읽기(ByVal a As System.Data.OleDb.OleDbConnection)
-        If abgu = "" Then
+        If 지점CUST목록 = "" Then
             전표표 = New DataTable : Exit Sub
         End If
         Dim oda As System.Data.OleDb.OleDbDataAdapter, str As String, stry As String
@@ -584,9 +584,9 @@ zzSkip:
 
         Dim Y As Integer
 
-        str = str & " FROM taxcode" & stry & " WHERE (CUST IN (" & abgu & ") OR CUST2 IN (" & abgv & "))"
+        str = str & " FROM taxcode" & stry & " WHERE (CUST IN (" & 지점CUST목록 & ") OR CUST2 IN (" & 지점CUST2목록 & "))"
 
-        If abgt <> "" Then str = str + " " & abgt
+        If 품목조건절 <> "" Then str = str + " " & 품목조건절
 
         Y = x가상시계.Year
         If ddate조건 <> "" Then
