@@ -284,7 +284,7 @@ Namespace dznet
                 Catch ex As BadPasswordException
                     File.Delete(target)
                     Return UNZIPRESPONSE.uzr_BadPassword
-                Catch ex As ZipException
+                Catch ex As Exception When TypeOf ex Is ZipException OrElse TypeOf ex Is Ionic.Zlib.ZlibException
                     File.Delete(target)
                     Dim r As Integer = 0
                     If MessageCallbackFlag Then
