@@ -209,7 +209,7 @@ Namespace dznet
                 End Using
             Catch ex As BadPasswordException
                 Return UNZIPRESPONSE.uzr_BadPassword
-            Catch ex As ZipException
+            Catch ex As Exception When TypeOf ex Is ZipException OrElse TypeOf ex Is Ionic.Zlib.ZlibException
                 Return UNZIPRESPONSE.uzr_ZipError
             Catch ex As IOException
                 Return UNZIPRESPONSE.uzr_ZipError
