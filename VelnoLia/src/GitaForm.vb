@@ -492,7 +492,7 @@ Public Class GitaForm
         PI.lb안내글.Text = "암호를 입력하세요."
         PI.lb히스토리.Visible = False
         If PI.ShowDialog() = DialogResult.OK Then
-            If PI.c패스워드.ToUpper = "ADMIN_PASSWORD" Then
+            If PI.c패스워드.ToUpper = My.MySettings.Default.관리자암호 Then
                 Try
                     Dim ZFilePath As String
                     Dim ds As OleDb.OleDbConnection
@@ -591,7 +591,7 @@ Public Class GitaForm
         PI.lb안내글.Text = "암호를 입력하세요."
         PI.lb히스토리.Visible = False
         If PI.ShowDialog() = DialogResult.OK Then
-            If PI.c패스워드.ToUpper = "ADMIN_PASSWORD" Then
+            If PI.c패스워드.ToUpper = My.MySettings.Default.관리자암호 Then
                 Call DrTAX부가세신고()
             End If
         End If
@@ -632,7 +632,7 @@ Public Class GitaForm
         PI.lb안내글.Text = "암호를 입력하세요."
         PI.lb히스토리.Visible = False
         If PI.ShowDialog() = DialogResult.OK Then
-            If PI.c패스워드.ToUpper = "ADMIN_PASSWORD" Then
+            If PI.c패스워드.ToUpper = My.MySettings.Default.관리자암호 Then
                 Dim fResult As String
                 Dim Worked As Process = Nothing
                 Dim ProcList As Process()
@@ -665,7 +665,7 @@ Public Class GitaForm
         PI.lb안내글.Text = "암호를 입력하세요."
         PI.lb히스토리.Visible = False
         If PI.ShowDialog() = DialogResult.OK Then
-            If PI.c패스워드.ToUpper = "ADMIN_PASSWORD" Then
+            If PI.c패스워드.ToUpper = My.MySettings.Default.관리자암호 Then
                 If MainUt.다운로드_스크래핑모듈Test() = False Then
                     Exit Sub
                 End If
@@ -687,7 +687,7 @@ Public Class GitaForm
         PI.lb히스토리.Visible = False
 
         If PI.ShowDialog() = DialogResult.OK Then
-            If PI.c패스워드.ToUpper = "ADMIN_PASSWORD" Then
+            If PI.c패스워드.ToUpper = My.MySettings.Default.관리자암호 Then
 
                 If MainUt.다운로드_스크래핑모듈Test() = False Then
                     Exit Sub

@@ -1,4 +1,5 @@
-' The settings the files read (web service addresses of the SOAP clients), in the shape Visual Studio generates;
+' The settings the files read (web service addresses of the SOAP clients, and the password of GitaForm's
+' staff test menus), in the shape Visual Studio generates;
 ' every address points at this machine's own services (web/start.sh, on 127.0.0.1:8080).
 Option Strict On
 Option Explicit On
@@ -86,6 +87,15 @@ Namespace My
         Public ReadOnly Property LormeLia_peltefen1444_81_WebOrder_WebOrder() As String
             Get
                 Return CType(Me("LormeLia_peltefen1444_81_WebOrder_WebOrder"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ADMIN_PASSWORD")>  _
+        Public ReadOnly Property 관리자암호() As String
+            Get
+                Return CType(Me("관리자암호"),String)
             End Get
         End Property
     End Class
