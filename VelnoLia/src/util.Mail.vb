@@ -39,11 +39,8 @@ Partial Module util
                     Return Nothing
                 End Try
             End If
-            reader.Close()
             End Using
-            con.Close()
             comm.Dispose()
-            con.Dispose()
             End Using
 
         Catch ex As Exception
@@ -93,7 +90,6 @@ Partial Module util
                 Using conn
                 conn.Open()
                 cmmd.ExecuteNonQuery()
-                conn.Close()
                 End Using
                 Return True
             Catch e As Exception

@@ -265,7 +265,6 @@ Public Class UtilTip
         ' failure.
         Using r As IO.Stream = Client.OpenRead("http://news.bbc.co.uk/nol/shared/img/bbc_news_120x60.gif")
         pic.Image = Bitmap.FromStream(r)
-        r.Close() ' Close the Stream as we have done with it
         End Using
         End Using
     End Sub
@@ -367,7 +366,6 @@ Public Class UtilTip
         ' Shutdown before Close ends both directions of the connection before the socket is
         ' released.
         s.Shutdown(Net.Sockets.SocketShutdown.Both)
-        s.Close()
         Console.WriteLine(strresult)
         End Using
 
