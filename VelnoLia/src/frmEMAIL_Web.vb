@@ -30,7 +30,7 @@ Public Class frmEMAIL_Web
         Try
             Using sc As New SmtpClient()
             sc.Host = "smtp.example"
-            sc.Credentials = New NetworkCredential("SMTP_USER", "SMTP_PASSWORD")
+            sc.Credentials = New NetworkCredential(My.MySettings.Default.웹메일계정, My.MySettings.Default.웹메일암호)
             sc.DeliveryMethod = SmtpDeliveryMethod.Network
 
             sc.Send(o메일)

@@ -175,7 +175,7 @@ Partial Module util
         Dim key As String = p보내는메일.Trim
         ' The caller's sender is replaced, so every message goes out from the same account whose
         ' user name Smtp송신 logs in with.
-        p보내는메일 = "mailer@mail.example"
+        p보내는메일 = My.MySettings.Default.메일계정
 
         Dim 메일본문 As String = "사업자번호 : " & STRT(sv공급자대체("사업자등록번호", "", "", False, 0), "", "").Trim & vbCrLf &
                         "상호 : " & STRT(sv공급자대체("상호", "", "", False, 0), "", "").Trim & vbCrLf &
@@ -223,7 +223,8 @@ Partial Module util
     End Function
 
     ''' <summary>
-    ''' Creates a new SmtpClient on each call, with fixed host and credentials, and sends the
+    ''' Creates a new SmtpClient on each call, with a fixed host and the credentials of the settings
+    ''' 메일계정 and 메일암호, and sends the
     ''' message synchronously over the network. It returns True on success. On any exception it
     ''' returns False after calling F에러리포트 and showing a message box.
     ''' </summary>
@@ -231,7 +232,7 @@ Partial Module util
         Try
             Using SMTPClient As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient
             SMTPClient.Host = "mail.example"
-            SMTPClient.Credentials = New System.Net.NetworkCredential("mailer@mail.example", "YOUR_SMTP_PASSWORD")
+            SMTPClient.Credentials = New System.Net.NetworkCredential(My.MySettings.Default.메일계정, My.MySettings.Default.메일암호)
             SMTPClient.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
             SMTPClient.Send(o메일)
             End Using

@@ -1,5 +1,5 @@
-' The settings the files read (web service addresses of the SOAP clients, and the password of GitaForm's
-' staff test menus), in the shape Visual Studio generates;
+' The settings the files read (web service addresses of the SOAP clients, the password of GitaForm's
+' staff test menus, and the mail accounts of util.Smtp송신 and frmEMAIL_Web), in the shape Visual Studio generates;
 ' every address points at this machine's own services (web/start.sh, on 127.0.0.1:8080).
 Option Strict On
 Option Explicit On
@@ -96,6 +96,42 @@ Namespace My
         Public ReadOnly Property 관리자암호() As String
             Get
                 Return CType(Me("관리자암호"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("mailer@mail.example")>  _
+        Public ReadOnly Property 메일계정() As String
+            Get
+                Return CType(Me("메일계정"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_SMTP_PASSWORD")>  _
+        Public ReadOnly Property 메일암호() As String
+            Get
+                Return CType(Me("메일암호"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("SMTP_USER")>  _
+        Public ReadOnly Property 웹메일계정() As String
+            Get
+                Return CType(Me("웹메일계정"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("SMTP_PASSWORD")>  _
+        Public ReadOnly Property 웹메일암호() As String
+            Get
+                Return CType(Me("웹메일암호"),String)
             End Get
         End Property
     End Class
