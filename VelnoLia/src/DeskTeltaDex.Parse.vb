@@ -74,11 +74,11 @@ Partial Public Class DeskTeltaDex
                         '출금액
                         n출금액 = st값
                     Case "tranType"
-                        st잔액 = st값
+                        st거래점 = st값
                     Case "remark1"
                         st적요 = st값
                     Case "accountBalance"
-                        st거래점 = st값
+                        st잔액 = st값
                     Case "inoutName"
                         st비고 = st값
                 End Select

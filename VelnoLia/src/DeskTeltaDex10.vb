@@ -143,8 +143,8 @@ Public Class DeskTeltaDex10
             입력폴더 = Application.StartupPath & "\"
         End If
 
-        s입력폴더 = 입력폴더 & "InternetBanking\"
-        s결과폴더 = 입력폴더 & "InternetBanking\Result\"
+        s입력폴더 = 입력폴더 & "InternetBanking\Input.txt"
+        s결과폴더 = 입력폴더 & "InternetBanking\Result\Result.txt"
 
         환경초기값()
 
