@@ -1183,7 +1183,8 @@ Public Class Backup
     ''' <summary>
     ''' Runs on bk_thread. For each listed table it builds a parameterised INSERT from the type's
     ''' template, reads the source rows from the live database, and inserts them one by one. Per-row
-    ''' failures go to the error report and do not stop the copy.
+    ''' failures go to the error report and do not stop the copy. The labels, bars, timer and buttons
+    ''' are set through Me.Invoke, on the screen's own thread.
     ''' </summary>
     Private Sub Th_작업()
 
@@ -1204,10 +1205,12 @@ Public Class Backup
         Dim SQL2 As String
         Dim dt1 As DataTable = Nothing
 
-        lb테이블.Text = ""
-        lb퍼센트.Text = ""
+        Me.Invoke(New MethodInvoker(Sub()
+                                        lb테이블.Text = ""
+                                        lb퍼센트.Text = ""
 
-        pbarSUB.Value = 0
+                                        pbarSUB.Value = 0
+                                    End Sub))
 
         myconn = New OleDb.OleDbConnection(tempConnStr)
 
@@ -1215,7 +1218,7 @@ Public Class Backup
 
         For i = 0 To ar_COLUMN.Count - 1
 
-            lb테이블.Text = CStr(ar_COLUMN(i)(0))
+            Me.Invoke(New MethodInvoker(Sub() lb테이블.Text = CStr(ar_COLUMN(i)(0))))
             str1 = CStr(ar_COLUMN(i)(0))
             tablename = CStr(ar_COLUMN(i)(1))
 
@@ -1268,7 +1271,7 @@ Public Class Backup
             End Try
 
             ' pbarSUB.Maximum is reset per table, so the percentage restarts for each table.
-            pbarSUB.Maximum = dt1.Rows.Count
+            Me.Invoke(New MethodInvoker(Sub() pbarSUB.Maximum = dt1.Rows.Count))
             For x = 0 To dt1.Rows.Count - 1
                 ' A "재고" table gets its structure only. Its rows are never copied.
                 If str1 = "재고" Then Exit For
@@ -1292,19 +1295,21 @@ Public Class Backup
 
         myconn.Close()
 
-        lb테이블.Text = ""
+        Me.Invoke(New MethodInvoker(Sub()
+                                        lb테이블.Text = ""
 
-        ' Called once directly so the last count is shown before the timer stops.
-        F진행표시(New Object, New System.EventArgs)
+                                        ' Called once directly so the last count is shown before the timer stops.
+                                        F진행표시(New Object, New System.EventArgs)
 
-        tmBar.Enabled = False
-        pbarSUB.Value = 0
+                                        tmBar.Enabled = False
+                                        pbarSUB.Value = 0
 
-        pbarSUB.Value = 0
+                                        pbarSUB.Value = 0
 
-        lb테이블.Text = ""
-        lb퍼센트.Text = ""
-        Call FEnabled(True)
+                                        lb테이블.Text = ""
+                                        lb퍼센트.Text = ""
+                                        Call FEnabled(True)
+                                    End Sub))
 
         MsgBox("손상복구완료")
 

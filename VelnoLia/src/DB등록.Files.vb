@@ -76,9 +76,10 @@ Partial Public Class DB등록
     ''' <summary>
     ''' Returns True or False instead of throwing. Every exception is caught below, including the
     ''' FileNotFoundException raised here when the existence check fails, so in that case the user
-    ''' sees two message boxes and the result is False.
+    ''' sees two message boxes and the result is False. The content sent is the local file 저장경로 &amp; "\"
+    ''' &amp; 파일명, the same path 파일다운로드 writes to.
     ''' </summary>
-    Private Function 파일업로드(ByVal 서버 As String, ByVal 폴더 As String, ByVal 파일명 As String) As Boolean
+    Private Function 파일업로드(ByVal 서버 As String, ByVal 폴더 As String, ByVal 파일명 As String, ByVal 저장경로 As String) As Boolean
         Try
             If Not 파일존재확인(서버, 폴더, 파일명) Then
                 MsgBox("파일 [" & 파일명 & "]이 FTP서버에 존재하지 않습니다.")
@@ -88,6 +89,10 @@ Partial Public Class DB등록
             Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & 서버 & "/" & 폴더 & "/" & 파일명), FtpWebRequest)
             request.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
             request.Method = WebRequestMethods.Ftp.UploadFile
+            Dim 내용 As Byte() = File.ReadAllBytes(저장경로 & "\" & 파일명)
+            Using 요청 As Stream = request.GetRequestStream()
+                요청.Write(내용, 0, 내용.Length)
+            End Using
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
             MsgBox("파일전송 : " & response.StatusDescription)
@@ -326,7 +331,7 @@ Partial Public Class DB등록
             ' message here and the "다운로드완료" box is skipped.
             Try
                 Dim Path As String = cb호스팅DB서버.SelectedItem.ToString
-                Dim Rtn = 파일업로드(Path, "회사업로드폴더", bakFile.Name)
+                Dim Rtn = 파일업로드(Path, "회사업로드폴더", bakFile.Name, lb파일경로.Text)
                 If Rtn = True Then
                     MsgBox("다운로드완료")
                 End If

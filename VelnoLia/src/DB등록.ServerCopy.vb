@@ -99,7 +99,8 @@ Partial Public Class DB등록
 
             strcnstr = DBCreate.DBCreate1(strtable, False)
             ' When drAT finds "SCType=0" in the DBCreate1 text, the target is emptied before the
-            ' insert and again after it, because bSubMax is tested once all rows are sent.
+            ' insert; bSubMax empties it again after the insert only when the source had no rows, so
+            ' the copied rows stay.
             If drAT("SCType=0", strcnstr, False) > 0 Then
 
                 '테이블을 초기화한다
@@ -178,7 +179,7 @@ Partial Public Class DB등록
                 dmo = k + 1
             Next
 
-            If bSubMax Then
+            If bSubMax AndAlso DT.Rows.Count = 0 Then
                 '테이블을 초기화한다
 
                 com = cn.CreateCommand
