@@ -5,13 +5,13 @@ Public Class C바코드128
     ''' </summary>
     Dim code As String
     ''' <summary>
-    ''' A weighted sum taken modulo 103, so it always lies between 0 and 102. Only 0 to 94 have a
-    ''' matching case in ConvertCheckCharValueToCharacter.
+    ''' A weighted sum taken modulo 103, so it always lies between 0 and 102, each with a matching
+    ''' case in ConvertCheckCharValueToCharacter.
     ''' </summary>
     Private m_CheckCharIndex As Integer
     ''' <summary>
-    ''' ConvertCheckCharValueToCharacter fills this, and GenerateBINARY places it between the data
-    ''' patterns and the closing pattern in code.
+    ''' ConvertCheckCharValueToCharacter fills this with the check character's pattern, and
+    ''' GenerateBINARY places it between the data patterns and the closing pattern in code.
     ''' </summary>
     Private m_CheckChar As String
     Private m_XArrStart As Integer
@@ -74,7 +74,7 @@ Public Class C바코드128
         ' When 디버깅 is True the method returns at once, and code keeps whatever it held before.
         If 디버깅 = True Then Exit Sub
 
-        code = 0
+        code = ""
         Dim checksumValue As Integer = 0
         Dim tempValue As Integer = 0
         Dim checkchar As Integer
@@ -168,203 +168,209 @@ Public Class C바코드128
                 Case ":"
                     code = code & "11100100110"
                     checkchar = 26
-                Case "<"
+                Case ";"
                     code = code & "11101100100"
+                    checkchar = 27
+                Case "<"
+                    code = code & "11100110100"
                     checkchar = 28
                 Case "="
-                    code = code & "11100110100"
+                    code = code & "11100110010"
                     checkchar = 29
                 Case ">"
-                    code = code & "11100110010"
-                    checkchar = 30
-                Case "@"
                     code = code & "11011011000"
+                    checkchar = 30
+                Case "?"
+                    code = code & "11011000110"
+                    checkchar = 31
+                Case "@"
+                    code = code & "11000110110"
                     checkchar = 32
                 Case "A"
-                    code = code & "11011000110"
+                    code = code & "10100011000"
                     checkchar = 33
                 Case "B"
-                    code = code & "11000110110"
+                    code = code & "10001011000"
                     checkchar = 34
                 Case "C"
-                    code = code & "10100011000"
+                    code = code & "10001000110"
                     checkchar = 35
                 Case "D"
-                    code = code & "10001011000"
+                    code = code & "10110001000"
                     checkchar = 36
                 Case "E"
-                    code = code & "10001000110"
+                    code = code & "10001101000"
                     checkchar = 37
                 Case "F"
-                    code = code & "10110001000"
+                    code = code & "10001100010"
                     checkchar = 38
                 Case "G"
-                    code = code & "10001101000"
+                    code = code & "11010001000"
                     checkchar = 39
                 Case "H"
-                    code = code & "10001100010"
+                    code = code & "11000101000"
                     checkchar = 40
                 Case "I"
-                    code = code & "11010001000"
+                    code = code & "11000100010"
                     checkchar = 41
                 Case "J"
-                    code = code & "11000101000"
+                    code = code & "10110111000"
                     checkchar = 42
                 Case "K"
-                    code = code & "11000100010"
+                    code = code & "10110001110"
                     checkchar = 43
                 Case "L"
-                    code = code & "10110111000"
+                    code = code & "10001101110"
                     checkchar = 44
                 Case "M"
-                    code = code & "10110001110"
+                    code = code & "10111011000"
                     checkchar = 45
                 Case "N"
-                    code = code & "10001101110"
+                    code = code & "10111000110"
                     checkchar = 46
                 Case "O"
-                    code = code & "10111011000"
+                    code = code & "10001110110"
                     checkchar = 47
                 Case "P"
-                    code = code & "10111000110"
+                    code = code & "11101110110"
                     checkchar = 48
                 Case "Q"
-                    code = code & "10001110110"
+                    code = code & "11010001110"
                     checkchar = 49
                 Case "R"
-                    code = code & "11101110110"
+                    code = code & "11000101110"
                     checkchar = 50
                 Case "S"
-                    code = code & "11010001110"
+                    code = code & "11011101000"
                     checkchar = 51
                 Case "T"
-                    code = code & "11000101110"
+                    code = code & "11011100010"
                     checkchar = 52
                 Case "U"
-                    code = code & "11011101000"
+                    code = code & "11011101110"
                     checkchar = 53
                 Case "V"
-                    code = code & "11011100010"
+                    code = code & "11101011000"
                     checkchar = 54
                 Case "W"
-                    code = code & "11011101110"
+                    code = code & "11101000110"
                     checkchar = 55
                 Case "X"
-                    code = code & "11101011000"
+                    code = code & "11100010110"
                     checkchar = 56
                 Case "Y"
-                    code = code & "11101000110"
+                    code = code & "11101101000"
                     checkchar = 57
                 Case "Z"
-                    code = code & "11100010110"
+                    code = code & "11101100010"
                     checkchar = 58
                 Case "["
-                    code = code & "11101101000"
+                    code = code & "11100011010"
                     checkchar = 59
                 Case "\"
-                    code = code & "11101100010"
+                    code = code & "11101111010"
                     checkchar = 60
                 Case "]"
-                    code = code & "11100011010"
+                    code = code & "11001000010"
                     checkchar = 61
                 Case "^"
-                    code = code & "11101111010"
+                    code = code & "11110001010"
                     checkchar = 62
                 Case "_"
-                    code = code & "11001000010"
+                    code = code & "10100110000"
                     checkchar = 63
                 Case "`"
-                    code = code & "11110001010"
+                    code = code & "10100001100"
                     checkchar = 64
                 Case "a"
-                    code = code & "10100110000"
+                    code = code & "10010110000"
                     checkchar = 65
                 Case "b"
-                    code = code & "10100001100"
+                    code = code & "10010000110"
                     checkchar = 66
                 Case "c"
-                    code = code & "10010110000"
+                    code = code & "10000101100"
                     checkchar = 67
                 Case "d"
-                    code = code & "10010000110"
+                    code = code & "10000100110"
                     checkchar = 68
                 Case "e"
-                    code = code & "10000101100"
+                    code = code & "10110010000"
                     checkchar = 69
                 Case "f"
-                    code = code & "10000100110"
+                    code = code & "10110000100"
                     checkchar = 70
                 Case "g"
-                    code = code & "10110010000"
+                    code = code & "10011010000"
                     checkchar = 71
                 Case "h"
-                    code = code & "10110000100"
+                    code = code & "10011000010"
                     checkchar = 72
                 Case "i"
-                    code = code & "10011010000"
+                    code = code & "10000110100"
                     checkchar = 73
                 Case "j"
-                    code = code & "10011000010"
+                    code = code & "10000110010"
                     checkchar = 74
                 Case "k"
-                    code = code & "10000110100"
+                    code = code & "11000010010"
                     checkchar = 75
                 Case "l"
-                    code = code & "10000110010"
+                    code = code & "11001010000"
                     checkchar = 76
                 Case "m"
-                    code = code & "11000010010"
+                    code = code & "11110111010"
                     checkchar = 77
                 Case "n"
-                    code = code & "11001010000"
+                    code = code & "11000010100"
                     checkchar = 78
                 Case "o"
-                    code = code & "11110111010"
+                    code = code & "10001111010"
                     checkchar = 79
                 Case "p"
-                    code = code & "11000010100"
+                    code = code & "10100111100"
                     checkchar = 80
                 Case "q"
-                    code = code & "10001111010"
+                    code = code & "10010111100"
                     checkchar = 81
                 Case "r"
-                    code = code & "10100111100"
+                    code = code & "10010011110"
                     checkchar = 82
                 Case "s"
-                    code = code & "10010111100"
+                    code = code & "10111100100"
                     checkchar = 83
                 Case "t"
-                    code = code & "10010011110"
+                    code = code & "10011110100"
                     checkchar = 84
                 Case "u"
-                    code = code & "10111100100"
+                    code = code & "10011110010"
                     checkchar = 85
                 Case "v"
-                    code = code & "10011110100"
+                    code = code & "11110100100"
                     checkchar = 86
                 Case "w"
-                    code = code & "10011110010"
+                    code = code & "11110010100"
                     checkchar = 87
                 Case "x"
-                    code = code & "11110100100"
+                    code = code & "11110010010"
                     checkchar = 88
                 Case "y"
-                    code = code & "11110010100"
+                    code = code & "11011011110"
                     checkchar = 89
                 Case "z"
-                    code = code & "11110010010"
+                    code = code & "11011110110"
                     checkchar = 90
                 Case "{"
-                    code = code & "11011011110"
+                    code = code & "11110110110"
                     checkchar = 91
                 Case "|"
-                    code = code & "11011110110"
+                    code = code & "10101111000"
                     checkchar = 92
                 Case "}"
-                    code = code & "11110110110"
+                    code = code & "10100011110"
                     checkchar = 93
                 Case "~"
-                    code = code & "10101111000"
+                    code = code & "10001011110"
                     checkchar = 94
             End Select
             ' Worked example for "12": "1" has value 17 at weight 1 and "2" has value 18 at weight
@@ -375,17 +381,19 @@ Public Class C바코드128
         Next
 
         ' Continuing the example: 53 + 104 = 157, and 157 Mod 103 = 54, which
-        ' ConvertCheckCharValueToCharacter maps to "V". An empty input gives 104 Mod 103 = 1.
+        ' ConvertCheckCharValueToCharacter maps to the pattern of "V". An empty input gives 104 Mod
+        ' 103 = 1.
         checksumValue = checksumValue + 104
         m_CheckCharIndex = checksumValue Mod 103
-        ' Reset before the lookup so that an index with no matching case, 95 to 102, leaves "0"
-        ' here rather than the previous call's character.
+        ' Reset before the lookup, which has a case for every index from 0 to 102 and so always
+        ' replaces it.
         m_CheckChar = 0
         ConvertCheckCharValueToCharacter(m_CheckCharIndex)
 
-        ' Wraps the data in a fixed opening pattern and a fixed closing pattern. GenerateBarcode
-        ' draws this string from left to right, one character per line.
-        code = "11010010000" & code & m_CheckChar & "11000111010"
+        ' Wraps the data in a fixed opening pattern and a fixed closing pattern, the stop
+        ' character with its final two-module bar. GenerateBarcode draws this string from left to
+        ' right, one character per line.
+        code = "11010010000" & code & m_CheckChar & "1100011101011"
         m_XArrStart = 0
         Dim C As String
 
@@ -394,9 +402,10 @@ Public Class C바코드128
         Next
     End Sub
     ''' <summary>
-    ''' Maps a checksum index back to a character in the same order as the table in GenerateBINARY.
-    ''' It stores the result in m_CheckChar instead of returning it, and any value outside 0 to 94
-    ''' leaves m_CheckChar unchanged.
+    ''' Maps a checksum index to its 11-module pattern, the one the table in GenerateBINARY gives
+    ''' the character of that value; 95 to 102 have no character there. It stores the result in
+    ''' m_CheckChar instead of returning it, and any value outside 0 to 102 leaves m_CheckChar
+    ''' unchanged.
     ''' </summary>
     Private Sub ConvertCheckCharValueToCharacter(ByVal CheckCharValue As Integer)
         ' With 디버깅 True, m_CheckChar keeps the value GenerateBINARY reset it to.
@@ -404,195 +413,211 @@ Public Class C바코드128
 
         Select Case CheckCharValue
             Case 0
-                m_CheckChar = " "
+                m_CheckChar = "11011001100"
             Case 1
-                m_CheckChar = "!"
+                m_CheckChar = "11001101100"
             Case 2
-                m_CheckChar = """"
+                m_CheckChar = "11001100110"
             Case 3
-                m_CheckChar = "#"
+                m_CheckChar = "10010011000"
             Case 4
-                m_CheckChar = "$"
+                m_CheckChar = "10010001100"
             Case 5
-                m_CheckChar = "%"
+                m_CheckChar = "10001001100"
             Case 6
-                m_CheckChar = "&"
+                m_CheckChar = "10011001000"
             Case 7
-                m_CheckChar = "'"
+                m_CheckChar = "10011000100"
             Case 8
-                m_CheckChar = "("
+                m_CheckChar = "10001100100"
             Case 9
-                m_CheckChar = ")"
+                m_CheckChar = "11001001000"
             Case 10
-                m_CheckChar = "*"
+                m_CheckChar = "11001000100"
             Case 11
-                m_CheckChar = "+"
+                m_CheckChar = "11000100100"
             Case 12
-                m_CheckChar = ","
+                m_CheckChar = "10110011100"
             Case 13
-                m_CheckChar = "-"
+                m_CheckChar = "10011011100"
             Case 14
-                m_CheckChar = "."
+                m_CheckChar = "10011001110"
             Case 15
-                m_CheckChar = "/"
+                m_CheckChar = "10111001100"
             Case 16
-                m_CheckChar = "0"
+                m_CheckChar = "10011101100"
             Case 17
-                m_CheckChar = "1"
+                m_CheckChar = "10011100110"
             Case 18
-                m_CheckChar = "2"
+                m_CheckChar = "11001110010"
             Case 19
-                m_CheckChar = "3"
+                m_CheckChar = "11001011100"
             Case 20
-                m_CheckChar = "4"
+                m_CheckChar = "11001001110"
             Case 21
-                m_CheckChar = "5"
+                m_CheckChar = "11011100100"
             Case 22
-                m_CheckChar = "6"
+                m_CheckChar = "11001110100"
             Case 23
-                m_CheckChar = "7"
+                m_CheckChar = "11101101110"
             Case 24
-                m_CheckChar = "8"
+                m_CheckChar = "11101001100"
             Case 25
-                m_CheckChar = "9"
+                m_CheckChar = "11100101100"
             Case 26
-                m_CheckChar = ":"
+                m_CheckChar = "11100100110"
             Case 27
-                m_CheckChar = ";"
+                m_CheckChar = "11101100100"
             Case 28
-                m_CheckChar = "<"
+                m_CheckChar = "11100110100"
             Case 29
-                m_CheckChar = "="
+                m_CheckChar = "11100110010"
             Case 30
-                m_CheckChar = ">"
+                m_CheckChar = "11011011000"
             Case 31
-                m_CheckChar = "?"
+                m_CheckChar = "11011000110"
             Case 32
-                m_CheckChar = "@"
+                m_CheckChar = "11000110110"
             Case 33
-                m_CheckChar = "A"
+                m_CheckChar = "10100011000"
             Case 34
-                m_CheckChar = "B"
+                m_CheckChar = "10001011000"
             Case 35
-                m_CheckChar = "C"
+                m_CheckChar = "10001000110"
             Case 36
-                m_CheckChar = "D"
+                m_CheckChar = "10110001000"
             Case 37
-                m_CheckChar = "E"
+                m_CheckChar = "10001101000"
             Case 38
-                m_CheckChar = "F"
+                m_CheckChar = "10001100010"
             Case 39
-                m_CheckChar = "G"
+                m_CheckChar = "11010001000"
             Case 40
-                m_CheckChar = "H"
+                m_CheckChar = "11000101000"
             Case 41
-                m_CheckChar = "I"
+                m_CheckChar = "11000100010"
             Case 42
-                m_CheckChar = "J"
+                m_CheckChar = "10110111000"
             Case 43
-                m_CheckChar = "K"
+                m_CheckChar = "10110001110"
             Case 44
-                m_CheckChar = "L"
+                m_CheckChar = "10001101110"
             Case 45
-                m_CheckChar = "M"
+                m_CheckChar = "10111011000"
             Case 46
-                m_CheckChar = "N"
+                m_CheckChar = "10111000110"
             Case 47
-                m_CheckChar = "O"
+                m_CheckChar = "10001110110"
             Case 48
-                m_CheckChar = "P"
+                m_CheckChar = "11101110110"
             Case 49
-                m_CheckChar = "Q"
+                m_CheckChar = "11010001110"
             Case 50
-                m_CheckChar = "R"
+                m_CheckChar = "11000101110"
             Case 51
-                m_CheckChar = "S"
+                m_CheckChar = "11011101000"
             Case 52
-                m_CheckChar = "T"
+                m_CheckChar = "11011100010"
             Case 53
-                m_CheckChar = "U"
+                m_CheckChar = "11011101110"
             Case 54
-                m_CheckChar = "V"
+                m_CheckChar = "11101011000"
             Case 55
-                m_CheckChar = "W"
+                m_CheckChar = "11101000110"
             Case 56
-                m_CheckChar = "X"
+                m_CheckChar = "11100010110"
             Case 57
-                m_CheckChar = "Y"
+                m_CheckChar = "11101101000"
             Case 58
-                m_CheckChar = "Z"
+                m_CheckChar = "11101100010"
             Case 59
-                m_CheckChar = "["
+                m_CheckChar = "11100011010"
             Case 60
-                m_CheckChar = "\"
+                m_CheckChar = "11101111010"
             Case 61
-                m_CheckChar = "]"
+                m_CheckChar = "11001000010"
             Case 62
-                m_CheckChar = "^"
+                m_CheckChar = "11110001010"
             Case 63
-                m_CheckChar = "_"
+                m_CheckChar = "10100110000"
             Case 64
-                m_CheckChar = "`"
+                m_CheckChar = "10100001100"
             Case 65
-                m_CheckChar = "a"
+                m_CheckChar = "10010110000"
             Case 66
-                m_CheckChar = "b"
+                m_CheckChar = "10010000110"
             Case 67
-                m_CheckChar = "c"
+                m_CheckChar = "10000101100"
             Case 68
-                m_CheckChar = "d"
+                m_CheckChar = "10000100110"
             Case 69
-                m_CheckChar = "e"
+                m_CheckChar = "10110010000"
             Case 70
-                m_CheckChar = "f"
+                m_CheckChar = "10110000100"
             Case 71
-                m_CheckChar = "g"
+                m_CheckChar = "10011010000"
             Case 72
-                m_CheckChar = "h"
+                m_CheckChar = "10011000010"
             Case 73
-                m_CheckChar = "i"
+                m_CheckChar = "10000110100"
             Case 74
-                m_CheckChar = "j"
+                m_CheckChar = "10000110010"
             Case 75
-                m_CheckChar = "k"
+                m_CheckChar = "11000010010"
             Case 76
-                m_CheckChar = "l"
+                m_CheckChar = "11001010000"
             Case 77
-                m_CheckChar = "m"
+                m_CheckChar = "11110111010"
             Case 78
-                m_CheckChar = "n"
+                m_CheckChar = "11000010100"
             Case 79
-                m_CheckChar = "o"
+                m_CheckChar = "10001111010"
             Case 80
-                m_CheckChar = "p"
+                m_CheckChar = "10100111100"
             Case 81
-                m_CheckChar = "q"
+                m_CheckChar = "10010111100"
             Case 82
-                m_CheckChar = "r"
+                m_CheckChar = "10010011110"
             Case 83
-                m_CheckChar = "s"
+                m_CheckChar = "10111100100"
             Case 84
-                m_CheckChar = "t"
+                m_CheckChar = "10011110100"
             Case 85
-                m_CheckChar = "u"
+                m_CheckChar = "10011110010"
             Case 86
-                m_CheckChar = "v"
+                m_CheckChar = "11110100100"
             Case 87
-                m_CheckChar = "w"
+                m_CheckChar = "11110010100"
             Case 88
-                m_CheckChar = "x"
+                m_CheckChar = "11110010010"
             Case 89
-                m_CheckChar = "y"
+                m_CheckChar = "11011011110"
             Case 90
-                m_CheckChar = "z"
+                m_CheckChar = "11011110110"
             Case 91
-                m_CheckChar = "{"
+                m_CheckChar = "11110110110"
             Case 92
-                m_CheckChar = "|"
+                m_CheckChar = "10101111000"
             Case 93
-                m_CheckChar = "}"
+                m_CheckChar = "10100011110"
             Case 94
-                m_CheckChar = "~"
+                m_CheckChar = "10001011110"
+            Case 95
+                m_CheckChar = "10111101000"
+            Case 96
+                m_CheckChar = "10111100010"
+            Case 97
+                m_CheckChar = "11110101000"
+            Case 98
+                m_CheckChar = "11110100010"
+            Case 99
+                m_CheckChar = "10111011110"
+            Case 100
+                m_CheckChar = "10111101110"
+            Case 101
+                m_CheckChar = "11101011110"
+            Case 102
+                m_CheckChar = "11110101110"
         End Select
     End Sub
 

@@ -87,15 +87,15 @@ Partial Public Class C카드단말기
             FID1 = FirstDataDLL.FDK_Creat()
             Try
             FirstDataDLL.FDK_Input(FID1, "RE", Code_str)
-            ' The result code only chooses which message box appears; the outputs below are read
-            ' and returned whatever the result is.
+            ' A parameter error or a failed parse is thrown, so the catch below shows it and no
+            ' outputs are read or returned; only a successful parse goes on to the table.
             result1 = FirstDataDLL.FDK_Execute(FID1, "DE")
             If 0 = result1 Then
                 MsgBox("결제 성공")
             ElseIf -1000 = result1 Then
-                MsgBox("파라미터에러")
+                Throw New Exception("파라미터에러")
             Else
-                MsgBox("데이터 분석 실패")
+                Throw New Exception("데이터 분석 실패")
             End If
 
             ' Callers read this table by row index and the "data" column, so changing the order of
