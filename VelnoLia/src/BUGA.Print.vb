@@ -8,8 +8,8 @@ Partial Public Class BUGA
     Dim v시작 As String
     Dim v마감 As String
     ''' <summary>
-    ''' v자리 and v자릿수 are only passed to DemoCheck along with the dates; nothing else in this class
-    ''' reads them.
+    ''' DemoCheck sets v자리 and v자릿수 to the years of the two dates; F거래처 reads the year table of
+    ''' each year between them.
     ''' </summary>
     Dim v자리 As Integer
     Dim v자릿수 As Integer

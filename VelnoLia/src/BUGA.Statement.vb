@@ -9,7 +9,7 @@ Partial Public Class BUGA
 
 
     ''' <summary>
-    ''' Builds a customer statement on the print form a. For each year from nFromYY to nToYY it
+    ''' Builds a customer statement on the print form a. For each year from v자리 to v자릿수 it
     ''' queries that year's grouped voucher totals into one shared DataTable. It then walks the
     ''' rows, keeps those that pass the entry-type filter in cb전표입력분조건, and writes item details and
     ''' amounts into a.fpS. While it writes, it keeps the running balance geummae and the totals
@@ -54,17 +54,17 @@ Partial Public Class BUGA
         Dim Conn As New System.Data.OleDb.OleDbConnection(ConnStr)
         t = New DataTable
         Dim hj_test As String = ""
-        ' The year range is inclusive; if nFromYY is greater than nToYY the loop never runs, t
+        ' The year range is inclusive; if v자리 is greater than v자릿수 the loop never runs, t
         ' stays empty and the no-data message follows.
-        For n = nFromYY To nToYY
-            hj_test = "Select" + cYY(n) + "년 from tb_kwon "
+        For n = v자리 To v자릿수
+            hj_test = "tb_kwon" + cYY(n) + "년 "
             hj_test = "select 합지번호 as 합지번호,전표번호 as 전표번호, sum(합지금액) as 합지금액" _
                     + ",sum(합지공급가액)as 합지공급가액" _
                     + ",sum(합지부가세) as 합지부가세,업체코드,공급사,품목명,적요,구분,전표일부," _
-                    + "합지박수,계산서여부,발생구분,합지물량,건별 " _
+                    + "합지박수,계산서여부,발생구분,합지물량,건별,단가,공급사2,소비자가,규격,색,장,장수,도수 " _
                     + "from " + hj_test
             hj_test = hj_test + "where 거래처=? and 전표일부 like ? " + s추가조건 + " " _
-                    + "Group by 적요,합지번호,전표번호,업체코드,공급사,품목명,구분,전표일부,합지박수,계산서여부,발생구분,합지물량,건별  "
+                    + "Group by 적요,합지번호,전표번호,업체코드,공급사,품목명,구분,전표일부,합지박수,계산서여부,발생구분,합지물량,건별,단가,공급사2,소비자가,규격,색,장,장수,도수  "
             Try
                 da = New OleDbDataAdapter(hj_test, Conn)
                 ' OLE DB parameters bind by position: the first ? takes the customer code, the

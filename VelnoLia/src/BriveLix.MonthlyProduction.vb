@@ -6,9 +6,9 @@ Partial Public Class BriveLix
     ''' <summary>
     ''' Builds the monthly production and change sheet in two passes over one query result. The
     ''' first pass groups rows by date and then by ITEMCODE_RMK1 and feeds only the lower three
-    ''' total rows. The second pass groups by ITEMCODE_RMK1 alone and produces both the detail lines
-    ''' and the upper three total rows. The form fields adcm, addt and 인쇄창 are overwritten on every
-    ''' call. adcq is set only when the sheet has been filled.
+    ''' total rows. The second pass takes the rows of the day adct, groups them by ITEMCODE_RMK1 alone
+    ''' and produces both the detail lines and the upper three total rows. The form fields adcm, addt
+    ''' and 인쇄창 are overwritten on every call. adcq is set only when the sheet has been filled.
     ''' </summary>
     Private Sub F월간생산실적() '월간생산실적/증감현황
         PBar1.Maximum = 3
@@ -37,7 +37,7 @@ Partial Public Class BriveLix
             ' [인사관리$] attaches GBN by line and by jig name or code, so one grouped row can appear
             ' once per matching GBN.
             strSQL = "SELECT A.LOGDATE LOGDATE, A.WDATE WDATE, A.ITEMCODE_RMK1 ITEMCODE_RMK1, A.ITEMCODE_RMK2 ITEMCODE_RMK2, A.ITEMCODE_NAME ITEMCODE_NAME, " &
-                        "A.REALQTY REALQTY, A.LINENO LINENO, A.JIGNAME JIGNAME, I.GBN GBN " &
+                        "A.REALQTY REALQTY, A.LINENO LINENO, A.JIGNAME JIGNAME, A.JIGCODE JIGCODE, I.GBN GBN " &
                         "FROM [인사관리$] I, ( " &
                         "SELECT '" & util.cYY(adcv) & "년 ' + LEFT(B.WDATE, 5) + '월' LOGDATE, " &
                         "B.WDATE WDATE, RMA.ITEMCODE_RMK1 ITEMCODE_RMK1, RMA.ITEMCODE_RMK2 ITEMCODE_RMK2, RMA.ITEMCODE_NAME ITEMCODE_NAME, " &
@@ -53,7 +53,7 @@ Partial Public Class BriveLix
             ' from the gun, htuksoo and 지름 product instead of piecewt, with nulls counted as 0 for
             ' gun and htuksoo.
             strSQL = "SELECT A.LOGDATE LOGDATE, A.WDATE WDATE, A.ITEMCODE_RMK1 ITEMCODE_RMK1, A.ITEMCODE_RMK2 ITEMCODE_RMK2, A.ITEMCODE_NAME ITEMCODE_NAME, " &
-                        "A.REALQTY REALQTY, A.NETWEIGHT NETWEIGHT, A.LINENO LINENO, A.JIGNAME JIGNAME, A.IFLAG " &
+                        "A.REALQTY REALQTY, A.NETWEIGHT NETWEIGHT, A.LINENO LINENO, A.JIGNAME JIGNAME, A.JIGCODE JIGCODE, A.IFLAG " &
                         ", I.GBN GBN " &
                         "FROM [인사관리$] I, ( " &
                         "SELECT '" & util.cYY(adcv) & "년 ' + LEFT(B.WDATE, 5) + '월' LOGDATE, " &
@@ -185,7 +185,7 @@ Partial Public Class BriveLix
         Next
         진행단계 = 2 '진행메세지
         'ALL
-        dt.DefaultView.RowFilter = "GUBUN LIKE '%" & adct & "%'"
+        dt.DefaultView.RowFilter = "WDATE LIKE '%" & adct & "%'"
         adcm = New System.Collections.ArrayList
         For iROW_ALL = 0 To dt.DefaultView.Count - 1
             With dt.DefaultView.Item(iROW_ALL)
@@ -200,7 +200,7 @@ Partial Public Class BriveLix
             ' differences are that each item also becomes a detail line, and it feeds a separate
             ' set of totals.
             XX1 = 0 : XX3 = 0 : strREF_ALL = "" : strREF = "" : strGUBUN = "" : isJIG = 0 : isCHK = 0
-            dt.DefaultView.RowFilter = "GUBUN LIKE '%" & adct & "%' AND ITEMCODE_RMK1=" & adcm(iROW)
+            dt.DefaultView.RowFilter = "WDATE LIKE '%" & adct & "%' AND ITEMCODE_RMK1=" & adcm(iROW)
             dt.DefaultView.Sort = "IFLAG"
             For i = 0 To dt.DefaultView.Count - 1
                 With dt.DefaultView.Item(i)

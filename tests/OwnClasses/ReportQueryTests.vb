@@ -1,0 +1,63 @@
+Imports System.Reflection
+Imports VelnoLia
+
+''' <summary>
+''' Reports built from their own query, on the test's own tables, as their print buttons run them once the date
+''' check has given the years: BUGA's statement (F거래처) and BriveLix's monthly production sheet (F월간생산실적).
+''' </summary>
+Public Class ReportQueryTests
+
+    Public Sub New()
+        ProgramStart.BehindLicenceCheck()
+    End Sub
+
+    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
+        o.GetType().GetField(name, NP).SetValue(o, v)
+    End Sub
+
+    ''' <summary>
+    ''' The statement reads the year table of the period's year and writes its slip row; the production sheet
+    ''' lists the day's item with its quantity plus weight (10 + 2 × 10).
+    ''' </summary>
+    <Fact>
+    Public Sub 거래처원장과_월간생산실적은_조회한_행으로_만들어진다()
+        Dim db = ProgramStart.Database
+        ProgramStart.Run(db, "CREATE TABLE tb_kwon24년 (거래처 INTEGER, 합지번호 INTEGER, 전표번호 TEXT, 합지금액 DOUBLE, 합지공급가액 DOUBLE, 합지부가세 DOUBLE, 업체코드 TEXT, 공급사 TEXT, 품목명 TEXT, 적요 TEXT, 구분 INTEGER, 전표일부 TEXT, 합지박수 TEXT, 계산서여부 INTEGER, 발생구분 INTEGER, 합지물량 TEXT, 건별 INTEGER, 단가 DOUBLE, 공급사2 TEXT, 소비자가 TEXT, 규격 TEXT, 색 TEXT, 장 TEXT, 장수 TEXT, 도수 TEXT)")
+        ProgramStart.Run(db, "INSERT INTO tb_kwon24년 VALUES (0, 1, 'A-1', 11000, 10000, 1000, 'K1', '', '볼트', '볼트납품', 1, '240501', '', 1, 1, '2', 0, 5000, '가나상사', '', '', '', '', '', '')")
+        Dim b As New BUGA
+        SetField(b, "v자리", 2024) : SetField(b, "v자릿수", 2024)
+        Dim names() As String = {"전표번호", "거래구분", "품목명", "공급사", "소비자가", "규격", "색", "장", "장수", "도수", "전표일부", "수량", "단위", "업체코드", "전사송장번호", "BOX", "계약번호", "포장", "매출금액", "매입금액", "매입잔금"}
+        Dim a As New frmPRINT With {.spFIELD = New String(names.Length - 1, 2) {}, .spEXTEND = New String(-1, -1) {}}
+        For i As Integer = 0 To names.Length - 1
+            a.spFIELD(i, 0) = names(i) : a.spFIELD(i, 1) = "" : a.spFIELD(i, 2) = ""
+        Next
+        a.fp정의(False, True)
+        b.GetType().GetMethod("F거래처", NP).Invoke(b, New Object() {a})
+        a.Close()
+        Assert.Equal(2, a.fpS.RowCount)
+        Assert.Equal("A-1", a.fpS.Cells(0, a.pos("전표번호")).Text)
+        Assert.Equal("가나상사", a.fpS.Cells(0, a.pos("공급사")).Text)
+        Assert.Equal("총계", a.fpS.Cells(1, 0).Text)
+
+        ProgramStart.Run(db, "CREATE TABLE [인사관리$] (라인 INTEGER, JG TEXT, JIGCODE INTEGER, GBN INTEGER)")
+        ProgramStart.Run(db, "INSERT INTO [인사관리$] VALUES (1, '', 7, 1)")
+        ProgramStart.Run(db, "CREATE TABLE [JIGCODE$] (JIGCODE INTEGER, JIGNAME TEXT)")
+        ProgramStart.Run(db, "INSERT INTO [JIGCODE$] VALUES (7, '지점1')")
+        ProgramStart.Run(db, "CREATE TABLE [자재코드$] (ITEMCODE TEXT, ITEMCODE_RMK1 INTEGER, ITEMCODE_RMK2 TEXT, ITEMCODE_NAME TEXT, gun DOUBLE, htuksoo DOUBLE, 지름 DOUBLE, piecewt DOUBLE)")
+        ProgramStart.Run(db, "INSERT INTO [자재코드$] VALUES ('ITEM000001', 5, '', '주물', 0, 0, 0, 2)")
+        ProgramStart.Run(db, "CREATE TABLE [주조외주-서대구_ONLINE] (WDATE TEXT, ITEMCODE TEXT, KIND TEXT, REALQTY DOUBLE, LINENO INTEGER, JIGCODE INTEGER, IFLAG TEXT, 메모 TEXT)")
+        ProgramStart.Run(db, "INSERT INTO [주조외주-서대구_ONLINE] VALUES ('2024-05-15', 'ITEM000001', 'A01', 10, 1, 7, 'F', '')")
+        Dim p As New BriveLix
+        SetField(p, "adcv", 2024) : SetField(p, "adct", "2024-05-15") : SetField(p, "addn", 2)
+        SetField(p, "지점배열", New Integer() {1}) : SetField(p, "adcl", New ArrayList)
+        p.GetType().GetMethod("F월간생산실적", NP).Invoke(p, Nothing)
+        Dim sheet = CType(p.GetType().GetField("인쇄창", NP).GetValue(p), frmPRINT).fpS
+        Assert.True(CBool(p.GetType().GetField("adcq", NP).GetValue(p)))
+        Assert.Equal("주물내(", sheet.Cells(0, 3).Text)
+        Assert.Equal("30", sheet.Cells(0, 4).Text.Trim)
+        p.Dispose()
+    End Sub
+
+End Class
