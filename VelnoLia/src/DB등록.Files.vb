@@ -89,9 +89,8 @@ Partial Public Class DB등록
             Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & 서버 & "/" & 폴더 & "/" & 파일명), FtpWebRequest)
             request.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
             request.Method = WebRequestMethods.Ftp.UploadFile
-            Dim 내용 As Byte() = File.ReadAllBytes(저장경로 & "\" & 파일명)
-            Using 요청 As Stream = request.GetRequestStream()
-                요청.Write(내용, 0, 내용.Length)
+            Using 내용 As FileStream = File.OpenRead(저장경로 & "\" & 파일명), 요청 As Stream = request.GetRequestStream()
+                내용.CopyTo(요청)
             End Using
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
