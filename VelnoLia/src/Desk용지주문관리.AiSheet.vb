@@ -302,11 +302,11 @@ Partial Public Class Desk용지주문관리
                     n2Z = n2Z + (30 * n3)        '- - - - - - - - - - - - - -
                     d = d + n3
                 Case "CBBB"
-                    s2Z = "라" & n3 : n4Z = 1865 : n5단가 = 45000 : n5금액 = 495
+                    s2Z = "라" & n3 : n4Z = 1865 : n5단가 = 45000 : n5금액 = 495 * n3
                     n2Z = n2Z + (30 * n3)        '- - - - - - - - - - - - - -
                     d = d + n3
                 Case "CB"
-                    s2Z = "명" & n3 : n4Z = 1243 : n5단가 = 45000 : n5금액 = 495
+                    s2Z = "명" & n3 : n4Z = 1243 : n5단가 = 45000 : n5금액 = 495 * n3
                     n2Z = n2Z + (30 * n3)        '- - - - - - - - - - - - - -
                     d = d + n3
                 ' An unknown kind blanks ST2(0) so the token is skipped below, the same way an
