@@ -95,12 +95,12 @@ Partial Public Class Desk용지주문관리
             ' makes a later call update this row instead of inserting again.
             ibd.PAPER = CInt(oCmd.ExecuteScalar)
             If ibd.예금주 <> "" Then
-                ibd.is용지승인여부 = "Y"
+                ibd.is용지승인여부 = True
                 F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
                 lb안내.Text = "주문자의 입금확인을 요청하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
                 lb안내.ForeColor = Color.Blue
             Else
-                ibd.is용지승인여부 = "N"
+                ibd.is용지승인여부 = False
                 F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
                 lb안내.Text = "주문자의 주문을 비승인하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
                 lb안내.ForeColor = Color.Red
@@ -117,7 +117,7 @@ Partial Public Class Desk용지주문관리
             oleDt.Rows(0).Item("소속명") = read거래처정보("회사명")    '소속명 
             OleDbAdapt.Update(oleDt)
 
-            ibd.is용지승인여부 = "Y"
+            ibd.is용지승인여부 = True
             F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
             lb안내.Text = "주문자의 입금확인을 요청하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
             lb안내.ForeColor = Color.Blue
@@ -128,7 +128,7 @@ Partial Public Class Desk용지주문관리
             oleDt.Rows(0).Item("SSDATE") = ""
             OleDbAdapt.Update(oleDt)
 
-            ibd.is용지승인여부 = "N"
+            ibd.is용지승인여부 = False
             F사용자정보변경(conn, "용지승인여부", CStr(ibd.PAPER), True)
             lb안내.Text = "주문자의 주문을 비승인하였습니다, 주문자유의사항을 참조하세요" & read거래처정보("POSNO")
             lb안내.ForeColor = Color.Red
@@ -165,10 +165,10 @@ Partial Public Class Desk용지주문관리
                 Case "예금번호" : If drVAL(value, True) > 0 Then sul.dNo = CInt(drVAL(value, True))
                 Case "예금금액" : If drVAL(value, True) > 0 Then sul.VAT = CInt(drVAL(value, True))
                 Case "계산서발행여부" : If drVAL(value, True) > 0 Then sul.계산서발행여부 = "Y" : sul.SEQ = CInt(drVAL(value, True))
-                ' Both approval keys set the text 승인 whatever value is passed; value supplies only
-                ' the PAPER number.
-                Case "용지승인여부" : sul.용지승인여부 = "승인" : sul.PAPER = CInt(drVAL(value, True))
-                Case "승인여부" : sul.용지승인여부 = "승인" : sul.PAPER = CInt(drVAL(value, True))
+                ' Both approval keys record Y or N as the caller has just set ibd.is용지승인여부; value
+                ' supplies only the PAPER number.
+                Case "용지승인여부" : sul.용지승인여부 = StrIF(ibd.is용지승인여부, "Y", "N") : sul.PAPER = CInt(drVAL(value, True))
+                Case "승인여부" : sul.용지승인여부 = StrIF(ibd.is용지승인여부, "Y", "N") : sul.PAPER = CInt(drVAL(value, True))
                 Case "FWORK" : If drVAL(value, True) > 0 Then sul.FWORK = CInt(drVAL(value, True))
                 ' An unknown key shows a prompt and returns before any write; Finally still resets
                 ' the cursor.
