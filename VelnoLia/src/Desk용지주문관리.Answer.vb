@@ -233,8 +233,8 @@ Partial Public Class Desk용지주문관리
         Me.Cursor = Cursors.WaitCursor
 
         Dim mCmd = mCn.CreateCommand
-        ' OLE DB binds the ? markers by position in the order the parameters were added, not by
-        ' name, so reordering these Add calls changes which value fills each marker.
+        ' OLE DB binds the ? markers by position, not by name, so each statement below puts the
+        ' parameters it needs in the order of its markers before it runs.
         mCmd.Parameters.Add("@jobid", OleDbType.VarChar, 50)
         mCmd.Parameters.Add("@m_id", OleDbType.VarChar, 50)
         mCmd.Parameters.Add("@m_name", OleDbType.VarChar, 50)
@@ -274,9 +274,17 @@ Partial Public Class Desk용지주문관리
             ' text; memo mode inserts a memo and reads its identity into m_작업번호.
             If hyz = False Then
                 mCmd.CommandText = "UPDATE MsnDB SET 답변자=?,답변=?,Coop=?,상태=100,COMPANYNAME=?,DBCOOP=?,답변작성시간=" + StrGetDate + " WHERE Jobid=" & m_작업번호
+                With mCmd.Parameters
+                    Dim 순서 = {.Item("@m_name"), .Item("@m_bigo"), .Item("@Coop"), .Item("@m_email"), .Item("@m_postn")}
+                    .Clear() : .AddRange(순서)
+                End With
                 mCmd.ExecuteNonQuery() '업무메세지내역에 답변달기
             Else
                 mCmd.CommandText = "insert into MsnMemo(Msn_ID,작성자,내용,작성시간) values (?,?,?," + StrGetDate + ")"
+                With mCmd.Parameters
+                    Dim 순서 = {.Item("@jobid"), .Item("@m_name"), .Item("@m_bigo")}
+                    .Clear() : .AddRange(순서)
+                End With
                 mCmd.ExecuteNonQuery()
                 mCmd.CommandText = "SELECT @@IDENTITY"
                 m_작업번호 = CInt(mCmd.ExecuteScalar())
