@@ -291,8 +291,8 @@ Partial Public Class Desk용지주문관리
       cn.Close()
     End Try
     ' F사용자정보변경 then runs on the caller's conn with the new voucher number and customer code.
-    F사용자정보변경(conn, "SA38", 전표번호, False)
-    F사용자정보변경(conn, "sa01", 고객코드, False)
+    F사용자정보변경(conn, "예금번호", 전표번호, False)
+    F사용자정보변경(conn, "V고객코드", 고객코드, False)
     m_입금매칭결과 = "입금처리 " & 예금자명 & " " & util.YEAR4(입금일) & "-" & 전표번호
     Return True
   End Function
