@@ -34,6 +34,10 @@ Partial Public Class GuraeGetPic
 
         Me.Cursor = Cursors.WaitCursor
         Dim oConn As New OleDbConnection(config.ConnStr)
+        ' The row is saved to the database 초기화1 read it from: the multi-connection entry when one is set.
+        If n멀티커넥션 > 0 Then
+            oConn = New OleDbConnection(CStr(config.al멀티커넥션(n멀티커넥션)(1)))
+        End If
         Dim sSQL As String
         oConn.Open()
 
@@ -226,6 +230,9 @@ Partial Public Class GuraeGetPic
     ''' </summary>
     Private Sub bt중복검사_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt중복검사.Click
         Dim oConn As New OleDbConnection(config.ConnStr)
+        If n멀티커넥션 > 0 Then
+            oConn = New OleDbConnection(CStr(config.al멀티커넥션(n멀티커넥션)(1)))
+        End If
         oConn.Open()
         cmd거래처생성 = oConn.CreateCommand
         cmd거래처생성.CommandText = "SELECT COUNT(*) FROM CODE_GURAE WHERE CODE <> " & n거래처코드 & " AND CODE_NAME=?"
