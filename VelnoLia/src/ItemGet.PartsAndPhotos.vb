@@ -301,7 +301,7 @@ Partial Public Class ItemGet
 
         ' A positive result shows the duplicate warning, and any other result shows the change
         ' message. The connection is closed only after the message box is dismissed.
-        If cmd품목.ExecuteScalar > 0 Then
+        If cmd품목.ExecuteNonQuery > 0 Then
             MsgBox("중복되는 관리코드가 있습니다", MsgBoxStyle.Critical, "확인")
 
         Else
@@ -333,7 +333,7 @@ Partial Public Class ItemGet
         End If
         cmd품목.Parameters.AddWithValue("@관리코드", tb비고.Text)
 
-        If cmd품목.ExecuteScalar > 0 Then
+        If cmd품목.ExecuteNonQuery > 0 Then
             MsgBox("중복되는 관리코드가 있습니다", MsgBoxStyle.Critical, "확인")
 
         Else
