@@ -610,7 +610,7 @@ Public Class IWOLJEGO
         ' The category code is converted through drVAL and placed as a number in the query. Item
         ' codes starting with B or b are left out.
         Dim SQL1 As String = "SELECT A.거래처,a.구분,C.NAME,A.CODE AS 일련번호, A.CODE,A.NAME AS 브랜드, a.maincode, B.NAME AS 품명, B.SNAME AS 규격, " &
-                            " B.GNAME AS 단위, JEGO단가, txt할인율 FROM DZSHOPJUSTCODE A LEFT JOIN DZSHOPJUST B ON A.CODE = B.SUBJECT LEFT JOIN ZHRM01 C ON A.inputcode =C.code WHERE a.maincode = " & drVAL(lb대분류코드.Text, True) & " AND LEFT(a.code,1) NOT IN (N'B',n'b')"
+                            " B.GNAME AS 단위, JEGO단가, txt할인율, a.NA FROM DZSHOPJUSTCODE A LEFT JOIN DZSHOPJUST B ON A.CODE = B.SUBJECT LEFT JOIN ZHRM01 C ON A.inputcode =C.code WHERE a.maincode = " & drVAL(lb대분류코드.Text, True) & " AND LEFT(a.code,1) NOT IN (N'B',n'b')"
 
         comm1 = New System.Data.OleDb.OleDbDataAdapter(SQL1, conn)
 
