@@ -4,7 +4,8 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' Handles the charge button. It first checks that a line is selected and that the chosen
     ''' business matches iow's second field. It then clears four message strings and runs isu, F입금처리,
-    ''' itc and F입금계산서발행 in turn, and lb안내 reports the first check that fails. F충전버튼상태 sets the charge,
+    ''' itc, F입금계산서발행 and 충전하기 in turn, and lb안내 reports the first step that fails or, when all
+    ''' pass, the charge with the other steps' notes. F충전버튼상태 sets the charge,
     ''' sales-slip and invoice buttons from 현재주문's counts. iss pulls one text segment out of iow.
     ''' </summary>
     Dim iow$
@@ -36,7 +37,7 @@ Partial Public Class Desk전자충전관리
         ipv = ""
         ipw = ""
         ' The checks short-circuit: the first one that returns False picks the message, and the
-        ' checks after it never run.
+        ' checks after it never run. Only when all four pass does 충전하기 charge.
         If isu() = False Then
             F충전결과답변(True) : lb안내.Text = ipt & "난 아직 電算에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
         ElseIf F입금처리() = False Then
@@ -45,8 +46,10 @@ Partial Public Class Desk전자충전관리
             F충전결과답변(True) : lb안내.Text = ipt & "난 아직 서버에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
         ElseIf F입금계산서발행() = False Then
             F충전결과답변(True) : lb안내.Text = ipt & "난 아직 서버에 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
-        Else
+        ElseIf 충전하기() = False Then
             F충전결과답변(True) : lb안내.Text = ipt & "주인님, 서버가 아직 연결되지않습니다. " & ipu & ", " & ipv & ", " & ipw
+        Else
+            F충전결과답변(True) : lb안내.Text = ipt & " " & ipu & ", " & ipv & ", " & ipw
         End If
     End Sub
     Private Sub F충전버튼상태()

@@ -39,7 +39,7 @@ Partial Public Class Desk전자충전관리
         conn.Open()
 
         '주거래처 정보 변경
-        sql = "select 다구성, 입금여부, 충전정보, 충전기존 from iMSN" & 현재주문순번
+        sql = "select 번호, 다구성, 입금여부, 충전정보, 충전기존 from iMSN" & 현재주문순번
         doS = New OleDbDataAdapter(sql, conn)
         dcS = New OleDbCommandBuilder(doS)
 
@@ -81,7 +81,7 @@ Partial Public Class Desk전자충전관리
 
 
         '충전 화일에 충전
-        sql = "select 기존잔액, 충전화일 from 거래처" & cust2
+        sql = "select * from 거래처" & cust2
         do2 = New OleDbDataAdapter(sql, conn)
         dc2 = New OleDbCommandBuilder(do2)
         do2.Fill(dt2)

@@ -14,7 +14,7 @@ Partial Public Class Desk전자충전관리
     ''' <summary>
     ''' A string-keyed collection read and written only through read거래처정보 and write거래처정보.
     ''' </summary>
-    Dim 거래처정보 As Collection
+    Dim 거래처정보 As New Collection
 
 #End Region
 
