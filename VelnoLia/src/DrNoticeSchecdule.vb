@@ -267,6 +267,7 @@ Public Class DrNoticeSchecdule
             C_column6 = 5
             C_column7 = 6
             C_column8 = 7
+            C_columncount = 8
 
             Try
 
@@ -278,11 +279,11 @@ Public Class DrNoticeSchecdule
                 fp1_Sheet1.ColumnHeader.Cells(0, C_column1).Text = "전체"
                 fp1_Sheet1.ColumnHeader.Cells(0, C_column2).Text = "순번"
                 fp1_Sheet1.ColumnHeader.Cells(0, C_column3).Text = "선택번호"
-                fp1_Sheet1.ColumnHeader.Cells(0, C_column4).Text = "선택코드"
+                fp1_Sheet1.ColumnHeader.Cells(0, C_column4).Text = "시작일자"
                 fp1_Sheet1.ColumnHeader.Cells(0, C_column5).Text = "시작시간"
-                fp1_Sheet1.ColumnHeader.Cells(0, C_column6).Text = "종료시간"
-                fp1_Sheet1.ColumnHeader.Cells(0, C_column7).Text = "시작일자"
-                fp1_Sheet1.ColumnHeader.Cells(0, C_column8).Text = "종료일자"
+                fp1_Sheet1.ColumnHeader.Cells(0, C_column6).Text = "종료일자"
+                fp1_Sheet1.ColumnHeader.Cells(0, C_column7).Text = "종료시간"
+                fp1_Sheet1.ColumnHeader.Cells(0, C_column8).Text = "비고"
 
             Catch ex As Exception
 
@@ -653,14 +654,14 @@ Public Class DrNoticeSchecdule
     ''' </summary>
     Private Sub Init_CalList()
         Dim sql As String
-        sql = "SELECT autokey,nocode FROM Schedule"
+        sql = "SELECT autokey,nocode,startdate,starttime,finishdate,finishtime,etc5 FROM Schedule"
         If rd메인.Checked Then
-            sql = "SELECT autokey,nocode FROM Schedule"
+            sql = "SELECT autokey,nocode,startdate,starttime,finishdate,finishtime,etc5 FROM Schedule"
             bt저장.Text = "저장"
             rd메인.ForeColor = Color.Blue
             rd공지.ForeColor = Color.Black
         Else
-            sql = "SELECT autokey,nocode,rollingtext FROM Notice"
+            sql = "SELECT autokey,nocode,startdate,starttime,finishdate,finishtime,etc5,rollingtext FROM Notice"
             bt저장.Text = "별도관리"
             rd메인.ForeColor = Color.Black
             rd공지.ForeColor = Color.Blue
@@ -704,8 +705,8 @@ Public Class DrNoticeSchecdule
 
         Try
             fp1_Sheet1.RowCount = DT.DefaultView.Count
-            ' The list gets as many columns as the query returned.
-            fp1_Sheet1.ColumnCount = DT.Columns.Count - 1 + 1
+            ' The list gets its C_columncount columns, the checkbox and one per field read below.
+            fp1_Sheet1.ColumnCount = C_columncount
 
         Catch ex As Exception
             Exit Sub
@@ -726,11 +727,11 @@ Public Class DrNoticeSchecdule
                     ' exclusion.
                     sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column2), DR1("autokey"), , False)
                     sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column3), DR1("nocode"), , True)
-                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column4), DR1("No"), , True)
-                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column5), DR1("jcode"), , True)
-                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column6), DR1("delflg"), , True)
-                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column7), DR1("startdate"), , True)
-                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column8), DR1("finishdate"), , False)
+                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column4), DR1("startdate"), , True)
+                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column5), DR1("starttime"), , True)
+                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column6), DR1("finishdate"), , True)
+                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column7), DR1("finishtime"), , True)
+                    sUtil.fpCellType(fp1.ActiveSheet.Cells(i, C_column8), DR1("etc5"), , False)
 
 
                     startdate.Add(fp1.ActiveSheet.Cells(i, C_column4).Value)
@@ -938,8 +939,8 @@ Public Class DrNoticeSchecdule
     End Sub
     ''' <summary>
     ''' Shape check for an edited list cell, chosen by column; True accepts the text. C_column4 and
-    ''' C_column6 need 10 characters, ':' at positions 4 and 7, and 8 characters from
-    ''' sUtil.ExtractNumber. C_column5 and C_column7 need 5 characters, '-' at 2, and 4 extracted.
+    ''' C_column6 (dates) need 10 characters, '-' at positions 4 and 7, and 8 characters from
+    ''' sUtil.ExtractNumber. C_column5 and C_column7 (times) need 5 characters, ':' at 2, and 4 extracted.
     ''' C_column3 needs 1 or 2 characters worth 1 to 10, the range of cb선택코드. C_column8 accepts
     ''' anything; other columns are refused.
     ''' </summary>
@@ -953,13 +954,13 @@ Public Class DrNoticeSchecdule
 
         Select Case ColumnIndex
             Case C_column4, C_column6
-                i1 = getStr.IndexOf(":")
-                ' Searching from index 5 finds the second ':', so text shaped dddd:dd:dd gives 4
+                i1 = getStr.IndexOf("-")
+                ' Searching from index 5 finds the second '-', so text shaped dddd-dd-dd gives 4
                 ' and 7.
-                i2 = If(getStr.Length >= 5, getStr.IndexOf(":", 5), -1)
+                i2 = If(getStr.Length >= 5, getStr.IndexOf("-", 5), -1)
                 If getStr.Length = 10 AndAlso S입력값.Length = 8 AndAlso i1 = 4 AndAlso i2 = 7 Then Return True
             Case C_column5, C_column7
-                i3 = getStr.IndexOf("-")
+                i3 = getStr.IndexOf(":")
                 If getStr.Length = 5 AndAlso S입력값.Length = 4 AndAlso i3 = 2 Then Return True
             Case C_column3
                 I입력값 = CInt(drVAL(S입력값, True))
@@ -984,16 +985,16 @@ Public Class DrNoticeSchecdule
             Case C_column3
                 ColumnName = "nocode"
             Case C_column4
-                ColumnName = "No"
-            Case C_column5
                 ColumnName = "startdate"
-            Case C_column6
+            Case C_column5
                 ColumnName = "starttime"
+            Case C_column6
+                ColumnName = "finishdate"
             Case C_column7
-                ColumnName = "jcode"
+                ColumnName = "finishtime"
 
             Case C_column8
-                ColumnName = "finishdate"
+                ColumnName = "etc5"
         End Select
 
         If ColumnName.Length = 0 Then

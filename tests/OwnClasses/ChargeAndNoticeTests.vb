@@ -2,7 +2,8 @@ Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
-''' Desk전자충전관리's charge (충전하기) on the test's own iMSN and 거래처 tables.
+''' Desk전자충전관리's charge (충전하기) on the test's own iMSN and 거래처 tables, and DrNoticeSchecdule's shape check
+''' of an edited list cell.
 ''' </summary>
 Public Class ChargeAndNoticeTests
 
@@ -41,6 +42,21 @@ Public Class ChargeAndNoticeTests
         End Try
         Assert.NotEqual("", CStr(ProgramStart.Run(db, "SELECT 충전정보 FROM iMSN4857")).Trim)
         Assert.Equal(8000L, CLng(ProgramStart.Run(db, "SELECT 충전화일 FROM 거래처4857")))
+    End Sub
+
+    ''' <summary>
+    ''' An edited list cell is checked in the shape the list holds it: dates as 2024-05-01, times as 09:30.
+    ''' </summary>
+    <Fact>
+    Public Sub 일정목록의_날짜와_시간은_저장된_모양으로_고친다()
+        Dim f As New DrNoticeSchecdule
+        Dim i As Integer = 0
+        For Each n In {"C_column1", "C_column2", "C_column3", "C_column4", "C_column5", "C_column6", "C_column7", "C_column8"}
+            SetField(f, n, i) : i += 1
+        Next
+        Assert.True(f.F형식오류체크(3, "2024-05-01"))
+        Assert.True(f.F형식오류체크(4, "09:30"))
+        f.Dispose()
     End Sub
 
 End Class
