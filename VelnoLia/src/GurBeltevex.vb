@@ -347,33 +347,33 @@ Public Class GurBeltevex
         Dim Hord As String = ""
         Select Case (cb거래처순위.SelectedIndex + 1)
             Case 1
-                Hname = "B.ord1 GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
+                Hname = " GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
                 Hord = "A"
             Case 2
-                Hname = "(B.amt1_p+B.amt2) GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
+                Hname = " GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
                 Hord = "A"
             Case 3, 5
-                Hname = "(B.amt1_p+B.amt1_v+B.amt2) GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
+                Hname = " GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
                 If cb거래처순위.SelectedIndex + 1 = 5 Then
                     Hord = "A"
                 Else
                     Hord = "A"
                 End If
             Case 4
-                Hname = "amt GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
+                Hname = " GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
                 Hord = "A"
             Case 7
             Case 6
                 Hname = " GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
             Case 8, 10
-                Hname = "B.amt1_p GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
+                Hname = " GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
                 If cb거래처순위.SelectedIndex + 1 = 10 Then
                     Hord = "A"
                 Else
                     Hord = "A"
                 End If
             Case 9
-                Hname = "B.amt1_p+B.amt2 GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
+                Hname = " GROUP BY  A.gurcode2, A.juk, A.ID, A.gurcode, A.ilgub, A.ILDATE, A.pangub"
                 Hord = "A"
         End Select
 
@@ -436,7 +436,7 @@ Public Class GurBeltevex
         Else
             For i As Integer = libYYYY1 To libYYYY2
                 cmd = New OleDbDataAdapter( _
-                        "SELECT A.gurcode AS code, A.ID, A.juk AS kindFR, A.gurcode2 AS gcodeFR, A.ILDATE, A.pangub, A.ilgub AS ilgubFR, SUM(A.am41-A.am42-A.am51) AS amt, SUM(A.qty41-A.qty42-A.qty51) AS qtyFR " _
+                        "SELECT A.gurcode AS code, A.ID, A.juk AS kindFR, A.gurcode2 AS gcodeFR, A.ILDATE, A.pangub, A.ilgub AS ilgubFR, SUM(A.am41-A.am42-A.am51) AS amt, SUM(A.qty41-A.qty42-A.qty51) AS qtyFR, SUM(A.amt1_p) AS amt1_p, SUM(A.amt1_v) AS amt1_v " _
                         + " FROM [" & cYY(i) & "DAY] A WHERE AM_code = 7 AND A.ILDATE BETWEEN '" & lfrDATE & "' AND '" & ltoDATE & "' " _
                         & Hname,
                                     cn)
