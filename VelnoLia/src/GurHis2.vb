@@ -295,7 +295,8 @@ Public Class GurHis2
 
         Dim iY As Integer
         Dim sSQL As String
-        Dim s1 As String
+        Dim s1 As String = " "
+        Dim s금액열 As String = ""
         Dim s주문내역 As String = ""
 
         ' The first passing ChkPass code among 50–59 sets the earliest 주문일자. Code 50 means no date
@@ -343,15 +344,16 @@ Public Class GurHis2
 
         s할인제외 = ChkPass("658", 71, "")
         s부가제외 = ChkPass("658", 72, "")
-        ' 71 and 72 choose the text of s1. Both set leaves it blank, exactly one picks the
-        ' matching expression, and neither aborts the load with a message.
+        ' 71 and 72 choose the amount columns that come before 시트.* in the SELECT list. Both set
+        ' adds none, exactly one picks the matching expressions, and neither aborts the load with a
+        ' message. s1 holds only the conditions added to the WHERE clause below.
         If (s할인제외 And s부가제외) Then
             s1 = " "
         ElseIf s할인제외 Then
-            s1 = "( 표준금액 as  할인제외금액, " +
+            s금액열 = "( 표준금액) as  할인제외금액, " +
              "( 표준금액-할인금액) as  부가제외금액, "
         ElseIf s부가제외 Then
-            s1 = "(부가제외금액+부가금액) as  할인제외금액, " +
+            s금액열 = "(부가제외금액+부가금액) as  할인제외금액, " +
                     " 부가제외금액, "
         Else
             Call SIGN("부가세/할인 제외 설정이 잘못되었습니다.|부가, 할인금액의 제외 등이 적절치 않습니다.", 2)
@@ -419,7 +421,7 @@ Public Class GurHis2
                     ".dbo.시트 시트 Left Outer Join 거래처 On 시트.거래처코드 = 거래처.거래처코드"
             ' Asks only for the rows still missing under the cap. For example, with a cap of 1000
             ' and 400 rows from the newest year, the next year's query uses Top 600.
-            sSQL = "SELECT Top " + CStr(iTOPCND - dt.Rows.Count) + " " + sSQL
+            sSQL = "SELECT Top " + CStr(iTOPCND - dt.Rows.Count) + " " + s금액열 + sSQL
             ' s1 goes inside the WHERE group after "1=1", so an empty s1 still yields valid
             ' syntax.
             If p역순타이틀 > 0 Then
