@@ -62,13 +62,13 @@ Public Class GANGIWOLold
     Public Sub F강제이월실행(ByVal is창띄우는작업 As Boolean)
         Me.Cursor = Cursors.WaitCursor
         has당해연도I = "WOL_MI" & MYEAR
-        has당해연도WO = "WOL_MI" & MYEAR
-        has당해연도SJ = "WOL_MI" & MYEAR
+        has당해연도WO = "WOL_WO" & MYEAR
+        has당해연도SJ = "WOL_SJ" & MYEAR
         has당해년호SJ = "SET_SJ" & MYEAR
         has당해년호Y = "SET_Y" & MYEAR
         has이전년월I = "WOL_MI" & OLDYEAR
-        has이전년월WO = "WOL_MI" & OLDYEAR
-        has이전년월SJ = "WOL_MI" & OLDYEAR
+        has이전년월WO = "WOL_WO" & OLDYEAR
+        has이전년월SJ = "WOL_SJ" & OLDYEAR
         has이전년월Y = "SET_Y" & OLDYEAR
         has이전년월SS = "SET_SS" & OLDYEAR
 
