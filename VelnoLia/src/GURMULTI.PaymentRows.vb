@@ -144,6 +144,7 @@ Partial Public Class GURMULTI
 		FpsDB.Cells(nD行, fpDB유틸.pos("일련번호", True, True)).Text = CStr(nPage)
 		
 		'거래처
+		nF = CInt(drVAL(FpS.Cells(nRow검색창, fp검색창유틸.pos("거래처코드", True, True)).Text, True))
 		If nF > 0 Then
 			FpsDB.Cells(nD行, fpDB유틸.pos("거래처", True, True)).Text = GuraeReadFast(ParamConn, "거래처", nF, False, False)
 			FpsDB.Cells(nD行, fpDB유틸.pos("주소", True, True)).Text = GuraeReadFast(ParamConn, "주소", nF, False, False)

@@ -3,7 +3,8 @@ Imports VelnoLia
 
 ''' <summary>
 ''' Reports built from their own query, on the test's own tables, as their print buttons run them once the date
-''' check has given the years: BUGA's statement (F거래처) and BriveLix's monthly production sheet (F월간생산실적).
+''' check has given the years: BUGA's statement (F거래처) and BriveLix's monthly production sheet (F월간생산실적); and
+''' the tables and rows that GANGIWOLold's carry-over and GURMULTI's payment-only statement row are built from.
 ''' </summary>
 Public Class ReportQueryTests
 
@@ -58,6 +59,64 @@ Public Class ReportQueryTests
         Assert.Equal("주물내(", sheet.Cells(0, 3).Text)
         Assert.Equal("30", sheet.Cells(0, 4).Text.Trim)
         p.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The carry-over copies each of last year's WOL tables (I, SJ, WO) into its own table of the new year, once;
+    ''' the run stops at the cash step, as this database has no cash book (Mngm2087).
+    ''' </summary>
+    <Fact>
+    Public Sub 이월은_WOL_테이블마다_한번씩_복사한다()
+        Dim db = ProgramStart.Database
+        Dim cols As String = "CODE INTEGER, IKSAN DOUBLE, BIMOK DOUBLE, ISACT DOUBLE, MISUIP DOUBLE, BAL_PASSIP DOUBLE, MISUOUT DOUBLE, IDANGANOW DOUBLE"
+        For i As Integer = 1 To 12
+            cols &= String.Format(", STATMM{0:00} DOUBLE, MISU{0:00} DOUBLE, CDANGA{0:00} DOUBLE, IDANGA{0:00} DOUBLE", i)
+        Next
+        Dim n As Integer = 0
+        For Each t In {"WOL_MI", "WOL_WO", "WOL_SJ"}
+            n += 1
+            ProgramStart.Run(db, "CREATE TABLE " & t & "86 (" & cols & ")")
+            ProgramStart.Run(db, "CREATE TABLE " & t & "87 (" & cols & ")")
+            ProgramStart.Run(db, "INSERT INTO " & t & "86 (CODE, IDANGANOW) VALUES (?, 5)", n)
+        Next
+        ProgramStart.Run(db, "CREATE TABLE SET_Y86 (SEQ INTEGER)")
+        ProgramStart.Run(db, "CREATE TABLE SET_SS86 (SEQ INTEGER)")
+        ProgramStart.Run(db, "CREATE TABLE SET_SJ87 (YYYYMM TEXT, CSHBALANCE DOUBLE)")
+        Dim f As New GANGIWOLold With {.WORK = "시스템관리", .MYEAR = "87", .OLDYEAR = "86"}
+        f.F강제이월실행(False)
+        f.Dispose()
+        Assert.Equal(1L, CLng(ProgramStart.Run(db, "SELECT COUNT(*) FROM WOL_MI87")))
+        Assert.Equal(2L, CLng(ProgramStart.Run(db, "SELECT MAX(CODE) FROM WOL_WO87")))
+        Assert.Equal(0L, CLng(ProgramStart.Run(db, "SELECT MAX(IDANGANOW) FROM WOL_WO87")))
+    End Sub
+
+    ''' <summary>
+    ''' A trade with payments only gets its statement row with the customer of its search row (code 9871, which
+    ''' the customer table doesn't hold).
+    ''' </summary>
+    <Fact>
+    Public Sub 입금만_있는_거래의_행에_거래처가_들어간다()
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE IF NOT EXISTS MST (nid INTEGER, kindno INTEGER, juno INTEGER, table0 INTEGER, table1 INTEGER, jubun2 INTEGER, FMEMO TEXT, TMEMO TEXT)")
+        Dim g As New GURMULTI
+        Dim search As New fp유틸(g.Fp) With {.spEXTEND = New String(-1, -1) {}}
+        Dim sheet As New fp유틸(g.FpDB) With {.spEXTEND = New String(-1, -1) {}}
+        Dim a() As String = {"C4", "C3명", "매출처코드", "매출처번호", "매입처번호", "", "업종번호", "5", "거래처코드"}
+        Dim b() As String = {"년월일", "일련번호", "거래처", "주소", "전화", "FAX", "호칭", "담당자명", "사업자번호", "업태", "시저", "100", "101"}
+        search.spFIELD = New String(a.Length - 1, 2) {} : sheet.spFIELD = New String(b.Length - 1, 2) {}
+        For i As Integer = 0 To a.Length - 1 : search.spFIELD(i, 0) = a(i) : Next
+        For i As Integer = 0 To b.Length - 1 : sheet.spFIELD(i, 0) = b(i) : Next
+        g.FpS.ColumnCount = a.Length : g.FpS.RowCount = 1 : g.FpsDB.ColumnCount = b.Length
+        g.FpS.Cells(0, 8).Text = "9871"
+        SetField(g, "fp검색창유틸", search) : SetField(g, "fpDB유틸", sheet) : SetField(g, "al결제행", New ArrayList)
+        SetField(g, "ar품목란정의", New Object(-1, 1) {}) : SetField(g, "ar날짜란정의", New Object(-1, 1) {})
+        ' The program's own connection class (each project compiles its own copy of the OleDb stand-in).
+        Dim conn As Object = Activator.CreateInstance(GetType(GURMULTI).Assembly.GetType("System.Data.OleDb.OleDbConnection"), ProgramStart.Database)
+        conn.Open()
+        g.품목없이입금내역만있을때(conn, 0, 0, 0)
+        conn.Close()
+        Assert.Equal("9871", g.FpsDB.Cells(g.FpsDB.RowCount - 1, 10).Text)
+        Assert.Contains("9871", g.FpsDB.Cells(g.FpsDB.RowCount - 1, 2).Text)
+        g.Dispose()
     End Sub
 
 End Class
