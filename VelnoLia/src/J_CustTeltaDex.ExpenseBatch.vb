@@ -118,9 +118,15 @@ Partial Public Class J_CustTeltaDex
         cmddb.Parameters.Add("@m담당자", OleDb.OleDbType.Integer)
         cmddb.Parameters.Add("@m메모", OleDb.OleDbType.VarWChar, 255)
         cmddb.Parameters.Add("@m메모번호", OleDb.OleDbType.VarWChar, 255)
+        cmddb.Parameters.Add("@m매출구분", OleDb.OleDbType.Integer)
+        cmddb.Parameters.Add("@m입력자", OleDb.OleDbType.Integer)
+        cmddb.Parameters.Add("@m입력일시", OleDb.OleDbType.Integer)
+        cmddb.Parameters.Add("@m변경자", OleDb.OleDbType.Integer)
+        cmddb.Parameters.Add("@m변경일시", OleDb.OleDbType.Integer)
+        cmddb.Parameters.Add("@m선택", OleDb.OleDbType.Integer)
 
 
-        sql = "INSERT INTO SALBUN" & skd & " (번호,DT_date,CUST,SCODE,SNAME,수량단가,수량,금액,부가세,CUSTTD,CSTAXTD,환율,환율일자,단위,메모1,순번,분류,규격,명칭,출고단가,출고금액,반품수량,메모번호,담당자,매출구분,입력자,입력일시,변경자,변경일시,선택) VALUES (@m번호,@m라인비번,@m전표번호,@m번호2,@m규격잠시,@m분류잠시,@m명칭,@m수량단가,@m수량,@m금액,@m부가세,@m출고단가,@m출고금액,@m반품수량,@m담당자,@m메모,@m메모번호)"
+        sql = "INSERT INTO SALBUN" & skd & " (번호,순번,DT_date,SCODE,CUST,분류,명칭,수량단가,수량,금액,부가세,출고단가,출고금액,반품수량,담당자,메모1,메모번호,매출구분,입력자,입력일시,변경자,변경일시,선택) VALUES (@m번호,@m라인비번,@m전표번호,@m번호2,@m규격잠시,@m분류잠시,@m명칭,@m수량단가,@m수량,@m금액,@m부가세,@m출고단가,@m출고금액,@m반품수량,@m담당자,@m메모,@m메모번호,@m매출구분,@m입력자,@m입력일시,@m변경자,@m변경일시,@m선택)"
 
 
         cmddb.CommandText = sql
@@ -169,10 +175,10 @@ Partial Public Class J_CustTeltaDex
         cmddb.Parameters("@m수량").Value = mdSqty
         cmddb.Parameters("@m금액").Value = mdSamt
         cmddb.Parameters("@m부가세").Value = mdNamt
-        cmddb.Parameters("@m출고단가").Value = mSawon
+        cmddb.Parameters("@m출고단가").Value = 0
         cmddb.Parameters("@m출고금액").Value = 0
         cmddb.Parameters("@m반품수량").Value = 0
-        cmddb.Parameters("@m담당자").Value = 0
+        cmddb.Parameters("@m담당자").Value = mSawon
 
         ' Builds the memo by decoding an empty memo, stamping the current time and encoding the
         ' result.
