@@ -27,10 +27,11 @@ Partial Public Class J_CustTeltaDex1906
             If custTable.Rows.Count > 0 Then
                 With custTable.Rows(0)
                     .Item("ERP차변코드") = erpCode
-                    ' A zero code clears the name and returns before the adapter update and the
-                    ' ledger lookup below, so neither runs.
+                    ' A zero code clears the name, saves the cleared row and returns before the
+                    ' ledger lookup below.
                     If erpCode = 0 Then
                         .Item("ERP차변명") = ""
+                        custAdapter.Update(custTable)
                         custConn.Close()
                         Exit Sub
                     End If

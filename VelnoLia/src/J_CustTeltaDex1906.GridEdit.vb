@@ -311,6 +311,7 @@ Partial Public Class J_CustTeltaDex1906
         Dim jConn As New OleDb.OleDbConnection(config.ConnStr)
         Dim jTable As DataTable
         Dim j%, jStr$
+        Dim s예약번호 As String = fpS.Cells(iRow, mfpH.pos("예약번호", True, True)).Text
         jStr = ""
         Try
             jStr = "" _
@@ -318,11 +319,11 @@ Partial Public Class J_CustTeltaDex1906
 
             jRs = New OleDb.OleDbDataAdapter(jStr, jConn)
             ' OleDb binds ? placeholders by position, so the parameter name has no effect.
-            jRs.SelectCommand.Parameters.AddWithValue("@예약번호", m환자명)
+            jRs.SelectCommand.Parameters.AddWithValue("@예약번호", s예약번호)
             jCS = New OleDb.OleDbCommandBuilder(jRs)
             jTable = New DataTable()
             jRs.Fill(jTable)
-            If m환자명.Trim <> "" AndAlso jTable.Rows.Count > 0 Then
+            If s예약번호.Trim <> "" AndAlso jTable.Rows.Count > 0 Then
 
                 jTable.Rows(0).Item("약수령시간") = 0
                 jTable.Rows(0).Item("다음약수령시간") = ""
