@@ -137,7 +137,10 @@ Partial Public Class J_CustTeltaDex1906
                     i = 0
                 End If
 
-
+                ' One transaction holds the inserts of every row, so a row that fails partway
+                ' leaves none of the file's rows behind (see the Catch below).
+                dbcn2.Open()
+                Dim tran As OleDbTransaction = dbcn2.BeginTransaction()
                 For idx As Integer = 0 To ds.Tables(2).Rows.Count - 1
 
                     JProgressBar.PerformStep()
@@ -212,11 +215,9 @@ Partial Public Class J_CustTeltaDex1906
                     kk = kk + ",null"
                     kk = kk + ")"
 
-                    ' Each row opens and closes its own connection, and no transaction wraps the
-                    ' loop. An exception partway through jumps to Catch after the earlier rows are
-                    ' already inserted.
-                    dbcn2.Open()
+                    ' Every row's insert runs in the file's transaction on the one open connection.
                     cmd = dbcn2.CreateCommand
+                    cmd.Transaction = tran
                     cmd.CommandText = kk
                     ' In order, v goes to 청구년월 and 출금동의키, and vv goes to CMS계약번호, CMS코드 and 수납번호.
                     ' The header supplies 처리일자 and 처리시간.
@@ -244,14 +245,13 @@ Partial Public Class J_CustTeltaDex1906
 
                     i = cmd.ExecuteScalar
 
-
-                    dbcn2.Close()
-
                     If i > 0 Then
                         bFound = True
                     End If
 
                 Next
+                tran.Commit()
+                dbcn2.Close()
 
                 ' count equals the number of rows looped over, because every row increments it
                 ' before its insert.
@@ -273,6 +273,8 @@ Partial Public Class J_CustTeltaDex1906
             히스토리저장(sendGubun, bankid, 30, 0, xID & "," & Dns.GetHostName(), cb은행명.Text & "|" & count.ToString + "건 처리 완료", J_DateFormat(출금이체일자), J_DateFormat(자동이체신청만료일시))
 
         Catch ex As Exception
+            ' Closing the connection rolls back the rows of a file that failed partway.
+            If dbcn2 IsNot Nothing Then dbcn2.Close()
             ' The full exception text is shown to the user and is also stored in the history
             ' record with status 1.
             MsgBox(ex.ToString)
