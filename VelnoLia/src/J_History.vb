@@ -53,9 +53,10 @@ Public Class J_History
     Private Sub J_History_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.fpUt = New fp유틸(fp)
         With Me.fpUt
-            Const Max열 = 7
-            ' Max열 = 7 gives indexes 0 to 7, matching the designer's 8 columns. Slot 0 of each row
-            ' is the header name, which fpUt.pos later looks up.
+            Const Max열 = 8
+            ' Max열 = 8 gives indexes 0 to 8: the designer's 8 columns and the 전송상태 column that
+            ' fp정의 adds after them. Slot 0 of each row is the header name, which fpUt.pos later
+            ' looks up.
             Dim spStr(Max열, 2) As String
 
 
@@ -83,6 +84,9 @@ Public Class J_History
             spStr(7, 0) = "요양보호사"
             spStr(7, 1) = ""
             spStr(7, 2) = ""
+            spStr(8, 0) = "전송상태"
+            spStr(8, 1) = ""
+            spStr(8, 2) = ""
 
             .spFIELD = spStr
             .fp정의(False, True)
