@@ -81,7 +81,7 @@ Partial Public Class J_LandefenCard1906
             "      ,정산금구분       " & vbLf & _
             "      ,종무여부         " & vbLf & _
             "FROM 매출내역           " & vbLf & _
-            "WHERE 정산금구분 = '" & SqlWhere & " " & vbLf & _
+            "WHERE 정산금구분 = '' " & SqlWhere & " " & vbLf & _
             "AND   매출구분   = '' " & " " & vbLf & _
             "AND   금액구분   = '0' " & " " & vbLf & _
             "AND   종무여부   = '" & zry & "' " & vbLf & _

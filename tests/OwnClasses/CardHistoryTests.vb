@@ -39,4 +39,32 @@ Public Class CardHistoryTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The card screen (J_LandefenCard1906) with the credit option checked. Its own start asks for menu rights that end
+    ''' the program here, so it is taken without its start and given the controls these steps read.
+    ''' </summary>
+    Private Shared Function 카드화면() As J_LandefenCard1906
+        Dim f = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(J_LandefenCard1906)), J_LandefenCard1906)
+        GC.SuppressFinalize(f)
+        f.rb여신 = New RadioButton With {.Checked = True}
+        f.fp = New FarPoint.Win.Spread.FpSpread : f.fpS = New FarPoint.Win.Spread.SheetView : f.fp.Sheets.Add(f.fpS)
+        Return f
+    End Function
+
+    ''' <summary>The credit search's totals come from the sales rows of the card in the period.</summary>
+    <Fact>
+    Public Sub 여신집계는_기간의_카드매출을_더한다()
+        ProgramStart.Run(ProgramStart.Database, "CREATE TABLE IF NOT EXISTS 매출내역 (매출일자 TEXT, 사업자번호 TEXT, 사업자명칭 TEXT, 업종_대 TEXT, 업종_중 TEXT, 정산금액 DOUBLE, 종무금액 DOUBLE, 업종_소 TEXT, 매입사업자번호 TEXT, 매입사업자명 TEXT, 신청일자 TEXT, 종무일자 TEXT, CardEnd_Day TEXT, 정산금구분 TEXT, 종무여부 TEXT, 매출구분 TEXT, 금액구분 TEXT, 매출카드명 TEXT)")
+        ProgramStart.Run(ProgramStart.Database, "INSERT INTO 매출내역 VALUES ('2024.05.15', '1', '가게', '', '', 5000, 5000, '', '', '', '2024.05.10', '2024.05.15', '', '', '48074', '', '0', '카드74')")
+        Dim f = 카드화면()
+        f.dt1 = New DateTimePicker With {.Value = New Date(2024, 5, 1)} : f.dt2 = New DateTimePicker With {.Value = New Date(2024, 5, 31)}
+        f.cb일자기준 = New ComboBox : f.cb카드명 = New ComboBox With {.Text = "1 카드74"}
+        f.lb총금액 = New Label : f.lb총_건수 = New Label : f.lb총매입금액 = New Label : f.lb총매입_건수 = New Label : f.lb총취소금액 = New Label
+        f.lb총취소_건수 = New Label : f.lb총가수금 = New Label : f.lb총가수금_건수 = New Label : f.lb총건수 = New Label
+        GetType(J_LandefenCard1906).GetField("zry", NP).SetValue(f, 48074)
+        Invoke(f, "zwv")
+        Assert.Equal("5,000", f.lb총금액.Text)
+        Assert.Equal("1", f.lb총건수.Text)
+    End Sub
+
 End Class
