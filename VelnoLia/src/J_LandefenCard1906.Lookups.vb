@@ -46,23 +46,23 @@ Partial Public Class J_LandefenCard1906
             조회일자 = 유효일자.Substring(0, 10)
             Sql = "SELECT * FROM 외상처조회 Where 번호 = " & zry & _
                  " and 유효일자 = ?" & _
-                 " and 유효시간 = ?" & _
+                 " and 거래처 = ?" & _
                  " and jcode = " & util.drVAL(fpS.Cells(행, zrt.pos("조사자", True, True)).Text, True) & _
                  ""
         Else
             조회일자 = Replace(유효일자.Substring(0, 10), "-", "")
             Sql = "SELECT * FROM 외상처조회 Where 번호 = " & zry & _
               " and 유효일자 = ?" & _
-              " and 유효시간 = ?" & _
+              " and 거래처 = ?" & _
               " and jcode = " & util.drVAL(fpS.Cells(행, zrt.pos("중간처리조사자", True, True)).Text, True) & _
               ""
         End If
 
         accDa1 = New OleDbDataAdapter(Sql, accCon)
         ' OLE DB binds ? placeholders by position and ignores the names, so the first value added
-        ' fills "유효일자 = ?" and the second fills "유효시간 = ?".
+        ' fills "유효일자 = ?" and the second fills "거래처 = ?".
+        accDa1.SelectCommand.Parameters.AddWithValue("@유효일자", 조회일자)
         accDa1.SelectCommand.Parameters.AddWithValue("@거래처", 거래처)
-        accDa1.SelectCommand.Parameters.AddWithValue("@유효시간", 조회일자)
         ' The command builder generates the UPDATE that accDa1.Update uses later, so the SELECT
         ' must return the table's key columns.
         accDa2 = New OleDbCommandBuilder(accDa1)

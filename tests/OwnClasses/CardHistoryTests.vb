@@ -67,4 +67,27 @@ Public Class CardHistoryTests
         Assert.Equal("1", f.lb총건수.Text)
     End Sub
 
+    ''' <summary>The reset of a grid row finds the surveyor's saved row of that customer on that day and releases it.</summary>
+    <Fact>
+    Public Sub 조사자해제는_그날의_거래처행을_찾는다()
+        Dim db = ProgramStart.Database
+        ProgramStart.Run(db, "CREATE TABLE IF NOT EXISTS 외상처조회 (autokey INTEGER PRIMARY KEY, 번호 INTEGER, 거래처 TEXT, 유효일자 TEXT, 유효시간 TEXT, jcode INTEGER, Jname TEXT)")
+        ProgramStart.Run(db, "INSERT INTO 외상처조회 (번호, 거래처, 유효일자, 유효시간, jcode, Jname) VALUES (48075, 'K75', '2024-05-15', '09:00', 7, '조사자')")
+        Dim f = 카드화면()
+        Dim names() As String = {"", "거래처", "유효일자", "조사자", "여신조사자번호", "거래상태사유", "지역매칭"}
+        Dim u As New fp유틸(f.fp) With {.spFIELD = New String(names.Length - 1, 2) {}}
+        For i As Integer = 0 To names.Length - 1
+            u.spFIELD(i, 0) = names(i) : u.spFIELD(i, 1) = "" : u.spFIELD(i, 2) = ""
+        Next
+        u.fp정의(False, True)
+        For Each v In {New Object() {"zrt", u}, New Object() {"MatchingCol", u}, New Object() {"MatchingItems", New String() {"0", "0"}}, New Object() {"zry", 48075}}
+            GetType(J_LandefenCard1906).GetField(CStr(v(0)), NP).SetValue(f, v(1))
+        Next
+        f.fpS.RowCount = 1
+        f.fpS.Cells(0, 1).Text = "K75" : f.fpS.Cells(0, 2).Text = "2024-05-15 (수)" : f.fpS.Cells(0, 3).Text = "7" : f.fpS.Cells(0, 4).Text = "3"
+        Invoke(f, "zxa", 0)
+        Assert.Equal(0L, ProgramStart.Run(db, "SELECT jcode FROM 외상처조회 WHERE 번호 = 48075"))
+        Assert.Equal("2.기업폐업", f.fpS.Cells(0, 5).Text)
+    End Sub
+
 End Class
