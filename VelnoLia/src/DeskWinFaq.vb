@@ -16,9 +16,9 @@ Public Class DeskWinFaq
     ''' is stored, and hF5 is the layout actually applied, which FarPoint_Save compares against
     ''' before writing.
     ''' </summary>
-    Dim hF3 As String
+    Dim hF3 As String = "DeskWinFaq"
     Dim hF5 As String
-    Dim hF6 As String
+    Dim hF6 As String = ""
     Dim _Tag As String
     Dim p유일 As Boolean
     Dim p성형 As Boolean
@@ -273,7 +273,8 @@ Public Class DeskWinFaq
 
     ''' <summary>
     ''' Rebuilds the grid from the whole cached table one matching row at a time, ignoring the
-    ''' selected category. ckOR decides whether any keyword or all keywords must match.
+    ''' selected category. The keywords are looked for in the questioner and mobile shown in the
+    ''' grid, and ckOR decides whether any keyword or all keywords must match.
     ''' </summary>
     Private Sub 직원답변Win도움말검색()
         Dim i As Integer
@@ -281,7 +282,7 @@ Public Class DeskWinFaq
         fpS.RowCount = 0
         For i = 0 To dtDoctorWinHelp.Rows.Count - 1
             With dtDoctorWinHelp.Rows(i)
-                If F멀티조건검색(.Item(""), tb검색.Text, ckOR.Checked) Then
+                If F멀티조건검색(.Item("QUESTIONER") & " " & .Item("MOBILE"), tb검색.Text, ckOR.Checked) Then
                     fpS.RowCount = fpS.RowCount + 1
                     r = fpS.RowCount - 1
                     fpS.Cells(r, spread.pos("등록번호", True, True)).Text = TRA(.Item("FAQ_ID"), "0000000", "-", -1, -1)
