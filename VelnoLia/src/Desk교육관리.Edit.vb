@@ -490,7 +490,7 @@ Partial Public Class Desk교육관리
             cmd.CommandText = "INSERT INTO M교육일정 " &
                               " (교육일시,교육장소,기초회계단계,강사,월,검색년도) "&
                               "VALUES " &
-                              "(@p1,@p2,@p3,@p4,'EMPTY')"
+                              "(@p1,@p2,@p3,@p4,'EMPTY',@p5)"
             ' Only the first 10 characters, the date part, are stored. The weekday is left out.
             cmd.Parameters.Add("@p1", OleDbType.VarChar).Value = util.drLEFT(문자열,10)
             cmd.Parameters.Add("@p2", OleDbType.VarChar).Value = p교육장소
@@ -498,6 +498,8 @@ Partial Public Class Desk교육관리
             ' the order of the combo items changes the meaning of stored values.
             cmd.Parameters.Add("@p3", OleDbType.VarChar).Value = CStr(cb기초회계.SelectedIndex)
             cmd.Parameters.Add("@p4", OleDbType.VarChar).Value = tb강사.Text
+            ' The search year is the year of the course date.
+            cmd.Parameters.Add("@p5", OleDbType.VarChar).Value = util.drLEFT(문자열,4)
             ' The schedule list is refreshed only after a successful insert, and the connection is
             ' closed on both success and failure.
             Try

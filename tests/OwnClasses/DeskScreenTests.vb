@@ -42,4 +42,32 @@ Public Class DeskScreenTests
         End Try
     End Sub
 
+    ''' <summary>A new course date, confirmed, is stored in the schedule table.</summary>
+    <Fact>
+    Public Sub 교육일정_추가는_확인하면_저장된다()
+        Dim db = ProgramStart.Database
+        ProgramStart.Run(db, "CREATE TABLE IF NOT EXISTS M교육일정 (교육일시 TEXT, 교육장소 TEXT, 기초회계단계 TEXT, 강사 TEXT, 월 TEXT, 검색년도 TEXT)")
+        ProgramStart.Run(db, "CREATE TABLE IF NOT EXISTS 교육일정 (교육일자 TEXT, 교육시간 TEXT, 구분 TEXT, 교육장소 TEXT)")
+        ProgramStart.Run(db, "CREATE TABLE IF NOT EXISTS doctorpasswd (userid TEXT, passwd TEXT)")
+        ProgramStart.Run(db, "INSERT INTO doctorpasswd (userid, passwd) VALUES ('MENU', 'PW52')")
+        Dim host As String = config.HostConnStr
+        config.HostConnStr = db
+        ProgramStart.LogIn()
+        ProgramStart.Answers("확인") = DialogResult.Yes
+        Dim f As New Desk교육관리(0, "교육장52", 25)
+        Try
+            ProgramStart.Answering(Function(o) TypeOf o Is PassInputBox,
+                                   Sub(o)
+                                       CType(o, PassInputBox).tb패스워드.Text = "pw52"
+                                       CType(o, PassInputBox).bt확인.PerformClick()
+                                   End Sub,
+                                   Sub() Invoke(f, "bt교육일추가_Click", f, EventArgs.Empty))
+            Assert.Equal(1, CInt(ProgramStart.Run(db, "SELECT COUNT(*) FROM M교육일정 WHERE 교육장소 = ?", "교육장52")))
+        Finally
+            ProgramStart.Answers.Remove("확인")
+            config.HostConnStr = host
+            ProgramStart.Done(f)
+        End Try
+    End Sub
+
 End Class
