@@ -168,8 +168,8 @@ Partial Public Class Desk통화관리창
     End Sub
 
     ''' <summary>
-    ''' Runs on a worker thread from the timer or directly from dt1_ValueChanged; it only fills
-    ''' fields and reads dt1.Value, leaving all drawing to F직게상태표시.
+    ''' Runs on a worker thread from the timer or directly from dt1_ValueChanged, one run at a time;
+    ''' it only fills fields and reads dt1.Value, leaving all drawing to F직게상태표시.
     ''' </summary>
     Private Sub F통계체크()
         If ed3.xDESINT111 = False Then Return
@@ -281,7 +281,9 @@ Partial Public Class Desk통화관리창
     Private Sub Tm통화분포_Tick(ByVal a As Object, ByVal b As System.EventArgs) Handles tm직게체크30sec.Tick
         ' Refreshes only while jfl is True or the login menu item is enabled.
         If Not jfl AndAlso Not ctm로그인접속.Enabled Then Exit Sub
-        ' Each tick starts a fresh thread kept in jhw; nothing waits for an earlier one to finish.
+        ' Each tick starts a fresh thread kept in jhw, unless the one an earlier tick started is still
+        ' running; that tick is then skipped, so two refreshes never fill the same fields at once.
+        If jhw IsNot Nothing AndAlso jhw.IsAlive Then Exit Sub
         jhw = New System.Threading.Thread(New ThreadStart(AddressOf F통계체크))
         jhw.Start()
     End Sub
@@ -296,13 +298,15 @@ Partial Public Class Desk통화관리창
         If jfl = False AndAlso ctm로그인접속.Enabled = False Then Exit Sub
 
         Dim 내부객체 As New OleDbConnection(ConnStr)
-        ' The filter is read first, then F통계체크 runs on the UI thread, and F기존예약처리 reuses the same
-        ' open connection; an error shows a message and skips the button colouring.
+        ' The filter is read first, then F통계체크 runs on the UI thread once a refresh a timer tick
+        ' started has finished, and F기존예약처리 reuses the same open connection; an error shows a
+        ' message and skips the button colouring.
         Try
             내부객체.Open()
             '''''''''''''''''''''''''''''''''이부분은필터
             jgx = svRead(내부객체, "필터", False)
             ''''''''''''''''''''''''''''''''
+            If jhw IsNot Nothing Then jhw.Join()
             F통계체크()
             F기존예약처리(내부객체)
         Catch ex As Exception

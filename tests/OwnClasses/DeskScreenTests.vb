@@ -70,4 +70,32 @@ Public Class DeskScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A statistics refresh still running keeps its thread: the next timer tick starts no second one beside it, and a
+    ''' date change runs its refresh once the running one has finished.
+    ''' </summary>
+    <Fact>
+    Public Sub 통화관리창_통계는_한번에_하나씩_새로고친다()
+        Dim f As New Desk통화관리창
+        Dim field = f.GetType().GetField("jhw", NP)
+        Dim ended As Boolean
+        Dim running As New Threading.Thread(Sub()
+                                                Threading.Thread.Sleep(1500)
+                                                ended = True
+                                            End Sub)
+        Try
+            f.GetType().GetField("jfl", NP).SetValue(f, True)
+            f.GetType().GetField("j라인버튼", NP).SetValue(f, New Button() {})
+            running.Start()
+            field.SetValue(f, running)
+            Invoke(f, "Tm통화분포_Tick", f, EventArgs.Empty)
+            Assert.Same(running, field.GetValue(f))
+            Invoke(f, "dt1_ValueChanged", f, EventArgs.Empty)
+            Assert.True(ended)
+        Finally
+            running.Join()
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
