@@ -47,8 +47,8 @@ Partial Public Class Desk통화관리창
     End Sub
     Private Sub StatusBar1_PanelClick(ByVal a As Object, ByVal b As System.Windows.Forms.StatusBarPanelClickEventArgs) Handles StatusBar1.PanelClick
         ' jhz holds notice rows filled by F통계체크, highest 순번 first; the help form opens for the
-        ' first row's 소스코드, and only when at least one row exists.
-        If jhz.Rows.Count > 0 Then
+        ' first row's 소스코드, and only when a refresh has filled jhz with at least one row.
+        If jhz IsNot Nothing AndAlso jhz.Rows.Count > 0 Then
             Dim 도움말폼 As QNAhelp = New QNAhelp
             도움말폼.url = url_Help_staff(jhz.Rows(0)("소스코드"))
             도움말폼.is직원용 = True

@@ -72,7 +72,8 @@ Public Class DeskScreenTests
 
     ''' <summary>
     ''' A statistics refresh still running keeps its thread: the next timer tick starts no second one beside it, and a
-    ''' date change runs its refresh once the running one has finished.
+    ''' date change runs its refresh once the running one has finished. A click on the status bar before any refresh
+    ''' opens nothing and throws nothing.
     ''' </summary>
     <Fact>
     Public Sub 통화관리창_통계는_한번에_하나씩_새로고친다()
@@ -83,6 +84,7 @@ Public Class DeskScreenTests
                                                 Threading.Thread.Sleep(1500)
                                                 ended = True
                                             End Sub)
+        Invoke(f, "StatusBar1_PanelClick", f, New StatusBarPanelClickEventArgs(Nothing, MouseButtons.Left, 1, 0, 0))
         Try
             f.GetType().GetField("jfl", NP).SetValue(f, True)
             f.GetType().GetField("j라인버튼", NP).SetValue(f, New Button() {})
