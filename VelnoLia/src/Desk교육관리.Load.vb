@@ -2,12 +2,12 @@ Partial Public Class Desk교육관리
     Inherits System.Windows.Forms.Form
 
     '
-    Dim m_화면설정기본값 As String
+    Dim m_화면설정기본값 As String = ""
     ''' <summary>
     ''' m_화면설정키 is the config key under which Desk교육관리_FormClosing stores the window and column layout, and from which
     ''' F화면배치복원 reads it back.
     ''' </summary>
-    Dim m_화면설정키 As String
+    Dim m_화면설정키 As String = "Desk교육관리"
     ''' <summary>
     ''' Holds the layout string read in F화면배치복원; Desk교육관리_FormClosing compares against it so that an unchanged layout is
     ''' not written again.

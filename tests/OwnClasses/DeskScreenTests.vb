@@ -42,7 +42,7 @@ Public Class DeskScreenTests
         End Try
     End Sub
 
-    ''' <summary>A new course date, confirmed, is stored in the schedule table.</summary>
+    ''' <summary>The screen's layout is read under its key as it opens, and a new course date, confirmed, is stored.</summary>
     <Fact>
     Public Sub 교육일정_추가는_확인하면_저장된다()
         Dim db = ProgramStart.Database
@@ -56,6 +56,8 @@ Public Class DeskScreenTests
         ProgramStart.Answers("확인") = DialogResult.Yes
         Dim f As New Desk교육관리(0, "교육장52", 25)
         Try
+            Invoke(f, "F그리드정의")
+            Invoke(f, "F화면배치복원")
             ProgramStart.Answering(Function(o) TypeOf o Is PassInputBox,
                                    Sub(o)
                                        CType(o, PassInputBox).tb패스워드.Text = "pw52"
