@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
@@ -11,12 +10,6 @@ Public Class CardHistoryTests
         ProgramStart.BehindLicenceCheck()
     End Sub
 
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Function Invoke(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Return o.GetType().GetMethod(name, NP).Invoke(o, args)
-    End Function
-
     ''' <summary>All records of the business are listed, each with its transfer status in the 전송상태 column.</summary>
     <Fact>
     Public Sub 이력은_전송상태를_제열에_보인다()
@@ -25,9 +18,9 @@ Public Class CardHistoryTests
         ProgramStart.Run(db, "INSERT INTO tblLongtermCareHistory (ProXcode, history, KangComy, KangMemType, KangUnm, KangKjno, KangHp, KangRate, KangChk, KangUcode) VALUES ('48072', '2024.05.15', '20240515', '1Y', '김하나', '400101-2', '010-1', '3', '', 'U1')")
         Dim f As New J_History
         Try
-            Invoke(f, "J_History_Load", Nothing, EventArgs.Empty)
+            ProgramStart.Invoke(f, "J_History_Load", Nothing, EventArgs.Empty)
             f.사업자번호Autokey = 48072
-            Invoke(f, "btn모든내역_LinkClicked", Nothing, Nothing)
+            ProgramStart.Invoke(f, "btn모든내역_LinkClicked", Nothing, Nothing)
             Dim s = f.fp_Sheet1
             Assert.Equal(1, s.RowCount)
             Assert.Equal("김하나", s.Cells(0, 2).Text)
@@ -61,8 +54,8 @@ Public Class CardHistoryTests
         f.cb일자기준 = New ComboBox : f.cb카드명 = New ComboBox With {.Text = "1 카드74"}
         f.lb총금액 = New Label : f.lb총_건수 = New Label : f.lb총매입금액 = New Label : f.lb총매입_건수 = New Label : f.lb총취소금액 = New Label
         f.lb총취소_건수 = New Label : f.lb총가수금 = New Label : f.lb총가수금_건수 = New Label : f.lb총건수 = New Label
-        GetType(J_LandefenCard1906).GetField("zry", NP).SetValue(f, 48074)
-        Invoke(f, "zwv")
+        ProgramStart.SetField(f, "zry", 48074)
+        ProgramStart.Invoke(f, "zwv")
         Assert.Equal("5,000", f.lb총금액.Text)
         Assert.Equal("1", f.lb총건수.Text)
     End Sub
@@ -81,11 +74,11 @@ Public Class CardHistoryTests
         Next
         u.fp정의(False, True)
         For Each v In {New Object() {"zrt", u}, New Object() {"MatchingCol", u}, New Object() {"MatchingItems", New String() {"0", "0"}}, New Object() {"zry", 48075}}
-            GetType(J_LandefenCard1906).GetField(CStr(v(0)), NP).SetValue(f, v(1))
+            ProgramStart.SetField(f, CStr(v(0)), v(1))
         Next
         f.fpS.RowCount = 1
         f.fpS.Cells(0, 1).Text = "K75" : f.fpS.Cells(0, 2).Text = "2024-05-15 (수)" : f.fpS.Cells(0, 3).Text = "7" : f.fpS.Cells(0, 4).Text = "3"
-        Invoke(f, "zxa", 0)
+        ProgramStart.Invoke(f, "zxa", 0)
         Assert.Equal(0L, ProgramStart.Run(db, "SELECT jcode FROM 외상처조회 WHERE 번호 = 48075"))
         Assert.Equal("2.기업폐업", f.fpS.Cells(0, 5).Text)
     End Sub

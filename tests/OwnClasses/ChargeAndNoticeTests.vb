@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
@@ -9,12 +8,6 @@ Public Class ChargeAndNoticeTests
 
     Public Sub New()
         ProgramStart.BehindLicenceCheck()
-    End Sub
-
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
-        o.GetType().GetField(name, NP).SetValue(o, v)
     End Sub
 
     ''' <summary>
@@ -34,8 +27,8 @@ Public Class ChargeAndNoticeTests
             config.HostConnStr = db
             f.write거래처정보("1", "DAGUK") : f.write거래처정보("4857", "VCODE")
             f.write거래처정보("5000", "JCHARGE") : f.write거래처정보("3000", "CHARGE")
-            SetField(f, "현재주문순번", 4857) : SetField(f, "현재주문", New COrderMsn)
-            Assert.True(CBool(f.GetType().GetMethod("충전하기", NP).Invoke(f, Nothing)))
+            ProgramStart.SetField(f, "현재주문순번", 4857) : ProgramStart.SetField(f, "현재주문", New COrderMsn)
+            Assert.True(CBool(ProgramStart.Invoke(f, "충전하기")))
         Finally
             config.HostConnStr = host
             f.Dispose()
@@ -52,7 +45,7 @@ Public Class ChargeAndNoticeTests
         Dim f As New DrNoticeSchecdule
         Dim i As Integer = 0
         For Each n In {"C_column1", "C_column2", "C_column3", "C_column4", "C_column5", "C_column6", "C_column7", "C_column8"}
-            SetField(f, n, i) : i += 1
+            ProgramStart.SetField(f, n, i) : i += 1
         Next
         Assert.True(f.F형식오류체크(3, "2024-05-01"))
         Assert.True(f.F형식오류체크(4, "09:30"))

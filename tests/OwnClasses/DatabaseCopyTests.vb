@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
@@ -20,17 +19,16 @@ Public Class DatabaseCopyTests
         Dim target As String = IO.Path.Combine(config.XDIR, "손상복구.mdb")
         If IO.File.Exists(target) Then IO.File.Delete(target)
         Dim b As New Backup("자료백업", False, True)
-        Dim field = Function(name As String) GetType(Backup).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic)
         Dim ui As Integer = Threading.Thread.CurrentThread.ManagedThreadId
         Dim others As New List(Of Integer)
         Try
             b.Show()
-            field("st_SUBTABLE").SetValue(b, New String() {})
-            field("tempName").SetValue(b, target)
+            ProgramStart.SetField(b, "st_SUBTABLE", New String() {})
+            ProgramStart.SetField(b, "tempName", target)
             b.lb퍼센트.Text = "50"
             AddHandler b.lb퍼센트.TextChanged, Sub() If Threading.Thread.CurrentThread.ManagedThreadId <> ui Then others.Add(Threading.Thread.CurrentThread.ManagedThreadId)
-            GetType(Backup).GetMethod("bt손상복구_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b, {b.bt손상복구, EventArgs.Empty})
-            Dim worker = CType(field("bk_thread").GetValue(b), Threading.Thread)
+            ProgramStart.Invoke(b, "bt손상복구_Click", b.bt손상복구, EventArgs.Empty)
+            Dim worker = CType(ProgramStart.GetField(b, "bk_thread"), Threading.Thread)
             Dim until As Date = Now.AddSeconds(30)
             While worker.IsAlive AndAlso Now < until
                 Application.DoEvents()

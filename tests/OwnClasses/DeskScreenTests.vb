@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
@@ -9,12 +8,6 @@ Public Class DeskScreenTests
 
     Public Sub New()
         ProgramStart.BehindLicenceCheck()
-    End Sub
-
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Sub Invoke(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        o.GetType().GetMethod(name, NP).Invoke(o, args)
     End Sub
 
     ''' <summary>
@@ -33,7 +26,7 @@ Public Class DeskScreenTests
         Try
             f.Show()
             f.tb검색.Text = "철수"
-            Invoke(f, "bt검색_Click", f, EventArgs.Empty)
+            ProgramStart.Invoke(f, "bt검색_Click", f, EventArgs.Empty)
             Assert.Equal(1, f.fpS.RowCount)
             Assert.Equal("김철수", f.fpS.Cells(0, 2).Text)
         Finally
@@ -56,14 +49,14 @@ Public Class DeskScreenTests
         ProgramStart.Answers("확인") = DialogResult.Yes
         Dim f As New Desk교육관리(0, "교육장52", 25)
         Try
-            Invoke(f, "F그리드정의")
-            Invoke(f, "F화면배치복원")
+            ProgramStart.Invoke(f, "F그리드정의")
+            ProgramStart.Invoke(f, "F화면배치복원")
             ProgramStart.Answering(Function(o) TypeOf o Is PassInputBox,
                                    Sub(o)
                                        CType(o, PassInputBox).tb패스워드.Text = "pw52"
                                        CType(o, PassInputBox).bt확인.PerformClick()
                                    End Sub,
-                                   Sub() Invoke(f, "bt교육일추가_Click", f, EventArgs.Empty))
+                                   Sub() ProgramStart.Invoke(f, "bt교육일추가_Click", f, EventArgs.Empty))
             Assert.Equal(1, CInt(ProgramStart.Run(db, "SELECT COUNT(*) FROM M교육일정 WHERE 교육장소 = ?", "교육장52")))
         Finally
             ProgramStart.Answers.Remove("확인")
@@ -80,21 +73,20 @@ Public Class DeskScreenTests
     <Fact>
     Public Sub 통화관리창_통계는_한번에_하나씩_새로고친다()
         Dim f As New Desk통화관리창
-        Dim field = f.GetType().GetField("jhw", NP)
         Dim ended As Boolean
         Dim running As New Threading.Thread(Sub()
                                                 Threading.Thread.Sleep(1500)
                                                 ended = True
                                             End Sub)
-        Invoke(f, "StatusBar1_PanelClick", f, New StatusBarPanelClickEventArgs(Nothing, MouseButtons.Left, 1, 0, 0))
+        ProgramStart.Invoke(f, "StatusBar1_PanelClick", f, New StatusBarPanelClickEventArgs(Nothing, MouseButtons.Left, 1, 0, 0))
         Try
-            f.GetType().GetField("jfl", NP).SetValue(f, True)
-            f.GetType().GetField("j라인버튼", NP).SetValue(f, New Button() {})
+            ProgramStart.SetField(f, "jfl", True)
+            ProgramStart.SetField(f, "j라인버튼", New Button() {})
             running.Start()
-            field.SetValue(f, running)
-            Invoke(f, "Tm통화분포_Tick", f, EventArgs.Empty)
-            Assert.Same(running, field.GetValue(f))
-            Invoke(f, "dt1_ValueChanged", f, EventArgs.Empty)
+            ProgramStart.SetField(f, "jhw", running)
+            ProgramStart.Invoke(f, "Tm통화분포_Tick", f, EventArgs.Empty)
+            Assert.Same(running, ProgramStart.GetField(f, "jhw"))
+            ProgramStart.Invoke(f, "dt1_ValueChanged", f, EventArgs.Empty)
             Assert.True(ended)
         Finally
             running.Join()

@@ -13,10 +13,6 @@ Public Class ItemAndLedgerTests
 
     Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
 
-    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
-        o.GetType().GetField(name, NP).SetValue(o, v)
-    End Sub
-
     Private Shared Function Box(ByVal o As Object, ByVal name As String) As TextBox
         Return CType(o.GetType().GetProperty(name, NP).GetValue(o, Nothing), TextBox)
     End Function
@@ -55,9 +51,9 @@ Public Class ItemAndLedgerTests
         Dim f As New GuraeGetPic("수정", 5, 1, 1)
         Try
             Box(f, "tb상호").Text = "새상호" : Box(f, "tb사업자번호").Text = ""
-            SetField(f, "s원상호", "새상호") : SetField(f, "s원사업자번호", "")
-            SetField(f, "dt거래처사본", copy) : SetField(f, "dt거래처원본", New DataTable) : SetField(f, "tqp", "h5거래처")
-            f.GetType().GetMethod("bt저장_Click", NP).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+            ProgramStart.SetField(f, "s원상호", "새상호") : ProgramStart.SetField(f, "s원사업자번호", "")
+            ProgramStart.SetField(f, "dt거래처사본", copy) : ProgramStart.SetField(f, "dt거래처원본", New DataTable) : ProgramStart.SetField(f, "tqp", "h5거래처")
+            ProgramStart.Invoke(f, "bt저장_Click", Nothing, EventArgs.Empty)
         Finally
             config.al멀티커넥션 = saved
             f.Dispose()
@@ -83,8 +79,8 @@ Public Class ItemAndLedgerTests
             SyncLock ProgramStart.Messages
                 before = ProgramStart.Messages.Count
             End SyncLock
-            f.GetType().GetMethod("xvc", NP).Invoke(f, New Object() {Nothing, EventArgs.Empty})
-            f.GetType().GetMethod("xvd", NP).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+            ProgramStart.Invoke(f, "xvc", Nothing, EventArgs.Empty)
+            ProgramStart.Invoke(f, "xvd", Nothing, EventArgs.Empty)
         Finally
             f.Dispose()
         End Try

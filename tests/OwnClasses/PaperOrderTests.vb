@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
@@ -11,23 +10,6 @@ Public Class PaperOrderTests
         ProgramStart.BehindLicenceCheck()
     End Sub
 
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
-        o.GetType().GetField(name, NP).SetValue(o, v)
-    End Sub
-
-    ''' <summary>An open connection of the program's own OleDb (the stand-in built into VelnoLia).</summary>
-    Private Shared Function Open(ByVal db As String) As Object
-        Dim cn As Object = Activator.CreateInstance(GetType(Desk용지주문관리).Assembly.GetType("System.Data.OleDb.OleDbConnection"), db)
-        cn.Open()
-        Return cn
-    End Function
-
-    Private Shared Function GetField(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetField(name, NP).GetValue(o)
-    End Function
-
     ''' <summary>Three sheets of kind 라 are billed as three times the sheet price (495 × 3).</summary>
     <Fact>
     Public Sub 주문시트는_장수만큼_금액을_매긴다()
@@ -36,14 +18,14 @@ Public Class PaperOrderTests
         ProgramStart.Run(db, "INSERT INTO DR_약어 VALUES ('', '라3', '1', '9999', '약')")
         Dim f As New Desk용지주문관리
         Dim columns As New fp유틸(f.fp) With {.spFIELD = New String(,) {{"약어", "", ""}, {"거래처", "", ""}}}
-        SetField(f, "m_목록열위치", columns)
-        SetField(f, "ibd", New COrderMsn)
-        SetField(f, "ian", "입금내역:CBBB장3 메모:")
+        ProgramStart.SetField(f, "m_목록열위치", columns)
+        ProgramStart.SetField(f, "ibd", New COrderMsn)
+        ProgramStart.SetField(f, "ian", "입금내역:CBBB장3 메모:")
         f.fpS.RowCount = 1 : f.fpS.ColumnCount = 2
-        Using cn = CType(Open(db), IDisposable)
-            f.GetType().GetMethod("FAI시트표시", NP).Invoke(f, New Object() {cn, cn, 0, 0})
+        Using cn = CType(ProgramStart.OwnConnection(db), IDisposable)
+            ProgramStart.Invoke(f, "FAI시트표시", cn, cn, 0, 0)
         End Using
-        Assert.Equal(1485, CType(GetField(f, "m_금액목록"), List(Of Integer))(0))
+        Assert.Equal(1485, CType(ProgramStart.GetField(f, "m_금액목록"), List(Of Integer))(0))
         f.Dispose()
     End Sub
 
@@ -61,13 +43,13 @@ Public Class PaperOrderTests
         ProgramStart.Run(db, "INSERT INTO [23))로그기록] VALUES (5501, ?)", New COrderMsn().Encoding())
         Dim f As New Desk용지주문관리
         f.fpAIS.RowCount = 10
-        SetField(f, "c거래처정보", New Collection)
-        SetField(f, "m_작업번호", 5501)
+        ProgramStart.SetField(f, "c거래처정보", New Collection)
+        ProgramStart.SetField(f, "m_작업번호", 5501)
         For Each holder In {"", "홍길동"}
             Dim ibd As New COrderMsn With {.PAPER = 5501, .예금주 = holder}
-            SetField(f, "ibd", ibd)
-            Using cn = CType(Open(db), IDisposable)
-                Assert.True(CBool(f.GetType().GetMethod("F메시지등록", NP).Invoke(f, New Object() {cn})))
+            ProgramStart.SetField(f, "ibd", ibd)
+            Using cn = CType(ProgramStart.OwnConnection(db), IDisposable)
+                Assert.True(CBool(ProgramStart.Invoke(f, "F메시지등록", cn)))
             End Using
             Dim logged As New COrderMsn
             logged.Decoding(CStr(ProgramStart.Run(db, "SELECT 사용자정보 FROM [23))로그기록] WHERE ORDERID=5501")))

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
@@ -17,14 +16,13 @@ Public Class PrintAndPaymentTests
     ''' </summary>
     <Fact>
     Public Sub 바코드128은_검사문자까지_규격의_막대로_그린다()
-        Dim code As FieldInfo = GetType(C바코드128).GetField("code", BindingFlags.NonPublic Or BindingFlags.Instance)
         Using bmp As New Bitmap(400, 80), g As Graphics = Graphics.FromImage(bmp)
             For Each text As String In {"Ab?", "Ok"}
                 Dim c As New C바코드128
                 c.Print바코드128(text, g, 0, 0, 300, 60)
                 Dim bc As New BarcodeLib.Barcode
                 bc.Encode(BarcodeLib.TYPE.CODE128, text).Dispose()
-                Assert.Equal(bc.EncodedValue, CStr(code.GetValue(c)))
+                Assert.Equal(bc.EncodedValue, CStr(ProgramStart.GetField(c, "code")))
             Next
         End Using
     End Sub

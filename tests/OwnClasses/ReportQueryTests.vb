@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VelnoLia
 
 ''' <summary>
@@ -12,12 +11,6 @@ Public Class ReportQueryTests
         ProgramStart.BehindLicenceCheck()
     End Sub
 
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
-        o.GetType().GetField(name, NP).SetValue(o, v)
-    End Sub
-
     ''' <summary>
     ''' The statement reads the year table of the period's year and writes its slip row; the production sheet
     ''' lists the day's item with its quantity plus weight (10 + 2 × 10).
@@ -28,14 +21,14 @@ Public Class ReportQueryTests
         ProgramStart.Run(db, "CREATE TABLE tb_kwon24년 (거래처 INTEGER, 합지번호 INTEGER, 전표번호 TEXT, 합지금액 DOUBLE, 합지공급가액 DOUBLE, 합지부가세 DOUBLE, 업체코드 TEXT, 공급사 TEXT, 품목명 TEXT, 적요 TEXT, 구분 INTEGER, 전표일부 TEXT, 합지박수 TEXT, 계산서여부 INTEGER, 발생구분 INTEGER, 합지물량 TEXT, 건별 INTEGER, 단가 DOUBLE, 공급사2 TEXT, 소비자가 TEXT, 규격 TEXT, 색 TEXT, 장 TEXT, 장수 TEXT, 도수 TEXT)")
         ProgramStart.Run(db, "INSERT INTO tb_kwon24년 VALUES (0, 1, 'A-1', 11000, 10000, 1000, 'K1', '', '볼트', '볼트납품', 1, '240501', '', 1, 1, '2', 0, 5000, '가나상사', '', '', '', '', '', '')")
         Dim b As New BUGA
-        SetField(b, "v자리", 2024) : SetField(b, "v자릿수", 2024)
+        ProgramStart.SetField(b, "v자리", 2024) : ProgramStart.SetField(b, "v자릿수", 2024)
         Dim names() As String = {"전표번호", "거래구분", "품목명", "공급사", "소비자가", "규격", "색", "장", "장수", "도수", "전표일부", "수량", "단위", "업체코드", "전사송장번호", "BOX", "계약번호", "포장", "매출금액", "매입금액", "매입잔금"}
         Dim a As New frmPRINT With {.spFIELD = New String(names.Length - 1, 2) {}, .spEXTEND = New String(-1, -1) {}}
         For i As Integer = 0 To names.Length - 1
             a.spFIELD(i, 0) = names(i) : a.spFIELD(i, 1) = "" : a.spFIELD(i, 2) = ""
         Next
         a.fp정의(False, True)
-        b.GetType().GetMethod("F거래처", NP).Invoke(b, New Object() {a})
+        ProgramStart.Invoke(b, "F거래처", a)
         a.Close()
         Assert.Equal(2, a.fpS.RowCount)
         Assert.Equal("A-1", a.fpS.Cells(0, a.pos("전표번호")).Text)
@@ -51,11 +44,11 @@ Public Class ReportQueryTests
         ProgramStart.Run(db, "CREATE TABLE [주조외주-서대구_ONLINE] (WDATE TEXT, ITEMCODE TEXT, KIND TEXT, REALQTY DOUBLE, LINENO INTEGER, JIGCODE INTEGER, IFLAG TEXT, 메모 TEXT)")
         ProgramStart.Run(db, "INSERT INTO [주조외주-서대구_ONLINE] VALUES ('2024-05-15', 'ITEM000001', 'A01', 10, 1, 7, 'F', '')")
         Dim p As New BriveLix
-        SetField(p, "adcv", 2024) : SetField(p, "adct", "2024-05-15") : SetField(p, "addn", 2)
-        SetField(p, "지점배열", New Integer() {1}) : SetField(p, "adcl", New ArrayList)
-        p.GetType().GetMethod("F월간생산실적", NP).Invoke(p, Nothing)
-        Dim sheet = CType(p.GetType().GetField("인쇄창", NP).GetValue(p), frmPRINT).fpS
-        Assert.True(CBool(p.GetType().GetField("adcq", NP).GetValue(p)))
+        ProgramStart.SetField(p, "adcv", 2024) : ProgramStart.SetField(p, "adct", "2024-05-15") : ProgramStart.SetField(p, "addn", 2)
+        ProgramStart.SetField(p, "지점배열", New Integer() {1}) : ProgramStart.SetField(p, "adcl", New ArrayList)
+        ProgramStart.Invoke(p, "F월간생산실적")
+        Dim sheet = CType(ProgramStart.GetField(p, "인쇄창"), frmPRINT).fpS
+        Assert.True(CBool(ProgramStart.GetField(p, "adcq")))
         Assert.Equal("주물내(", sheet.Cells(0, 3).Text)
         Assert.Equal("30", sheet.Cells(0, 4).Text.Trim)
         p.Dispose()
@@ -107,11 +100,9 @@ Public Class ReportQueryTests
         For i As Integer = 0 To b.Length - 1 : sheet.spFIELD(i, 0) = b(i) : Next
         g.FpS.ColumnCount = a.Length : g.FpS.RowCount = 1 : g.FpsDB.ColumnCount = b.Length
         g.FpS.Cells(0, 8).Text = "9871"
-        SetField(g, "fp검색창유틸", search) : SetField(g, "fpDB유틸", sheet) : SetField(g, "al결제행", New ArrayList)
-        SetField(g, "ar품목란정의", New Object(-1, 1) {}) : SetField(g, "ar날짜란정의", New Object(-1, 1) {})
-        ' The program's own connection class (each project compiles its own copy of the OleDb stand-in).
-        Dim conn As Object = Activator.CreateInstance(GetType(GURMULTI).Assembly.GetType("System.Data.OleDb.OleDbConnection"), ProgramStart.Database)
-        conn.Open()
+        ProgramStart.SetField(g, "fp검색창유틸", search) : ProgramStart.SetField(g, "fpDB유틸", sheet) : ProgramStart.SetField(g, "al결제행", New ArrayList)
+        ProgramStart.SetField(g, "ar품목란정의", New Object(-1, 1) {}) : ProgramStart.SetField(g, "ar날짜란정의", New Object(-1, 1) {})
+        Dim conn As Object = ProgramStart.OwnConnection(ProgramStart.Database)
         g.품목없이입금내역만있을때(conn, 0, 0, 0)
         conn.Close()
         Assert.Equal("9871", g.FpsDB.Cells(g.FpsDB.RowCount - 1, 10).Text)

@@ -18,7 +18,7 @@ Public Class TeltaDexTests
         Dim f As DeskTeltaDex10 = CType(util.F독립폼관리(New DeskTeltaDex10(), "", False, False), DeskTeltaDex10)
         Application.DoEvents()
         Try
-            Dim path = Function(name As String) CStr(GetType(DeskTeltaDex10).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+            Dim path = Function(name As String) CStr(ProgramStart.GetField(f, name))
             f.tb예금주계좌.Text = "1002-123-456789"
             Try
                 f.bt예금주.PerformClick()
@@ -27,22 +27,12 @@ Public Class TeltaDexTests
             End Try
             Assert.Contains("'2' : '1002-123-456789'", IO.File.ReadAllText(path("s입력폴더")))
             IO.File.WriteAllText(path("s결과폴더"), "{""data"" : ""홍길동""}")
-            GetType(DeskTeltaDex10).GetMethod("tm결과찾기_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+            ProgramStart.Invoke(f, "tm결과찾기_Tick", Nothing, EventArgs.Empty)
             Assert.Equal("홍길동", f.lb예금주.Text)
         Finally
             ProgramStart.Done(f)
             IO.Directory.Delete(IO.Path.GetDirectoryName(folder), True)
         End Try
-    End Sub
-
-    Private Const NP As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-
-    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
-        o.GetType().GetField(name, NP).SetValue(o, v)
-    End Sub
-
-    Private Shared Sub Invoke(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        o.GetType().GetMethod(name, NP).Invoke(o, args)
     End Sub
 
     ''' <summary>One grid row with the columns pos looks up (the screens' Load defines them from settings this run lacks).</summary>
@@ -66,16 +56,15 @@ Public Class TeltaDexTests
         ProgramStart.Run(db, "INSERT INTO SALBUN VALUES (1, 501, '91010100', 0, '')")
         Dim f As New J_CustTeltaDex
         Try
-            SetField(f, "mfp유틸", Columns(f.fp, "#STACKER", "#NAM", "#사이즈", "#B", "#NUM", "#POSULL"))
+            ProgramStart.SetField(f, "mfp유틸", Columns(f.fp, "#STACKER", "#NAM", "#사이즈", "#B", "#NUM", "#POSULL"))
             f.fpS.Cells(0, 0).Text = "501" : f.fpS.Cells(0, 1).Text = "사무용품" : f.fpS.Cells(0, 3).Text = "X-91010100"
-            f.lb거래처코드.Text = "7" : f.lb품목코드.Text = "3" : SetField(f, "mOrder번호", "5")
-            CType(f.GetType().GetProperty("lb사원코드1", NP).GetValue(f), Label).Text = "5"
-            SetField(f, "mFindField", New String() {"", "적요"}) : SetField(f, "mFindItem", New Object() {"", "사무용품"})
-            SetField(f, "mPara금액", 11000) : SetField(f, "mJunNo", 1)
+            f.lb거래처코드.Text = "7" : f.lb품목코드.Text = "3" : ProgramStart.SetField(f, "mOrder번호", "5")
+            CType(f.GetType().GetProperty("lb사원코드1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Label).Text = "5"
+            ProgramStart.SetField(f, "mFindField", New String() {"", "적요"}) : ProgramStart.SetField(f, "mFindItem", New Object() {"", "사무용품"})
+            ProgramStart.SetField(f, "mPara금액", 11000) : ProgramStart.SetField(f, "mJunNo", 1)
             ' The program's own OleDb stand-in, not the one compiled into the tests.
-            Using conn = CType(Activator.CreateInstance(GetType(J_CustTeltaDex).Assembly.GetType("System.Data.OleDb.OleDbConnection"), db), IDbConnection)
-                conn.Open()
-                Invoke(f, "경비전표저장", "0", 77, conn, conn.CreateCommand)
+            Using conn = CType(ProgramStart.OwnConnection(db), IDbConnection)
+                ProgramStart.Invoke(f, "경비전표저장", "0", 77, conn, conn.CreateCommand)
             End Using
             Assert.Equal("사무용품", ProgramStart.Run(db, "SELECT 명칭 FROM SALBUNSD91 WHERE 번호 = 77 AND CUST = 7 AND SCODE = 3 AND 순번 = 1 AND 담당자 = 5 AND 출고단가 = 0 AND 매출구분 = 12"))
             Assert.Equal(77, CInt(ProgramStart.Run(db, "SELECT 발행처 FROM SALBUN WHERE UNIQ = 1")))
@@ -98,14 +87,14 @@ Public Class TeltaDexTests
         Dim f As New J_CustTeltaDex1906
         Try
             Dim cols = Columns(f.fp, "거래처코드", "ERP차변명", "환자명", "수령시간", "예약번호", "약수령시간", "다음약수령시간")
-            SetField(f, "aapd", cols) : SetField(f, "mfpH", cols)
+            ProgramStart.SetField(f, "aapd", cols) : ProgramStart.SetField(f, "mfpH", cols)
             f.fpS.Cells(0, 0).Text = "C01" : f.fpS.Cells(0, 2).Text = "홍길동" : f.fpS.Cells(0, 4).Text = "R-100"
-            SetField(f, "변경", True)
-            Invoke(f, "F거래처ERP코드저장", 0, 0, "")
+            ProgramStart.SetField(f, "변경", True)
+            ProgramStart.Invoke(f, "F거래처ERP코드저장", 0, 0, "")
             Assert.Equal(0, CInt(ProgramStart.Run(db, "SELECT ERP차변코드 FROM ALDAVEL_CUST1 WHERE 번호 = 1")))
 
             ProgramStart.Answers("상병 수령취소 확인") = DialogResult.Yes
-            Invoke(f, "F_btn수령확인_Click", Nothing, EventArgs.Empty)
+            ProgramStart.Invoke(f, "F_btn수령확인_Click", Nothing, EventArgs.Empty)
             Assert.Equal(0, CInt(ProgramStart.Run(db, "SELECT 약수령시간 FROM 외래접수 WHERE 예약번호 = 'R-100'")))
         Finally
             f.Dispose()
@@ -131,8 +120,8 @@ Public Class TeltaDexTests
         Dim f As New J_CustTeltaDex1906
         Try
             J_config.resultFilePath = IO.Path.Combine(folder, "result.xml") : J_config.landefenFolderPath = folder
-            SetField(f, "bankid", "88") : SetField(f, "sendGubun", "S1") : SetField(f, "출금이체일자", "20240105") : SetField(f, "자동이체신청만료일시", "20241231")
-            Invoke(f, "main_TeltaDex제출")
+            ProgramStart.SetField(f, "bankid", "88") : ProgramStart.SetField(f, "sendGubun", "S1") : ProgramStart.SetField(f, "출금이체일자", "20240105") : ProgramStart.SetField(f, "자동이체신청만료일시", "20241231")
+            ProgramStart.Invoke(f, "main_TeltaDex제출")
             Assert.Equal(0, CInt(ProgramStart.Run(db, "SELECT COUNT(*) FROM MERP_출금이체파일납부자관리와출금동의마스타 WHERE 증권번호 = '123'")))
         Finally
             J_config.resultFilePath = saved(0) : J_config.landefenFolderPath = saved(1)

@@ -136,6 +136,29 @@ Friend Module ProgramStart
         End Using
     End Function
 
+    Private Const Members As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+
+    ''' <summary>Sets a field of one of the program's objects, as the step a test stands in for would have set it.</summary>
+    Friend Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
+        o.GetType().GetField(name, Members).SetValue(o, v)
+    End Sub
+
+    Friend Function GetField(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, Members).GetValue(o)
+    End Function
+
+    ''' <summary>Runs a method or event handler of one of the program's objects by its name, as its caller or event would.</summary>
+    Friend Function Invoke(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return o.GetType().GetMethod(name, Members).Invoke(o, args)
+    End Function
+
+    ''' <summary>An open connection of the program's own OleDb (each project compiles its own copy of the OleDb stand-in).</summary>
+    Friend Function OwnConnection(ByVal connStr As String) As Object
+        Dim cn As Object = Activator.CreateInstance(GetType(MainStart).Assembly.GetType("System.Data.OleDb.OleDbConnection"), connStr)
+        cn.Open()
+        Return cn
+    End Function
+
     ''' <summary>The tables the setup makes in a new local database, each from its DBCreate template.</summary>
     Friend ReadOnly SetupTables() As String = {"COMMANDER", "MEMOS", "USERSINI", "USERS", "ITEM", "PARTCODE", "GURAE", "SA", "sqMEMBER", "POST", "WOL91", "HAL", "GTIT", "PRICE", "VAT", "BALJU", "SUJU", "FAX", "SERIAL", "PART", "EM", "ILHIS", "JUNPO", "MISUSTAT", "USENET", "PASS", "JIMOK", "sqGEJONG", "sqCFGSV", "ITSUB", "ITSUB2", "SAPAY2", "ACC05", "SA05", "MISU05", "IL05", "SILSA", "IT05", "IT05001", "ITN05", "CID", "SCHEDULE", "VATITEM", "CARD", "BANK", "ITSUB3"}
 
