@@ -17,6 +17,8 @@ Public Class PaperOrderTests
         ProgramStart.Run(db, "CREATE TABLE IF NOT EXISTS DR_약어 (거래처 TEXT, 계정구분 TEXT, 출력물 TEXT, 일자 TEXT, 약어 TEXT)")
         ProgramStart.Run(db, "INSERT INTO DR_약어 VALUES ('', '라3', '1', '9999', '약')")
         Dim f As New Desk용지주문관리
+        ' The screen's 1-second timer counts from the reload time that its Load stamps; these steps run without Load.
+        f.tm1000ms컨트롤.Stop()
         Dim columns As New fp유틸(f.fp) With {.spFIELD = New String(,) {{"약어", "", ""}, {"거래처", "", ""}}}
         ProgramStart.SetField(f, "m_목록열위치", columns)
         ProgramStart.SetField(f, "ibd", New COrderMsn)
@@ -42,6 +44,7 @@ Public Class PaperOrderTests
         ProgramStart.Run(db, "INSERT INTO [0123))주문메시지] VALUES (5501, 'Y', '', '', '')")
         ProgramStart.Run(db, "INSERT INTO [23))로그기록] VALUES (5501, ?)", New COrderMsn().Encoding())
         Dim f As New Desk용지주문관리
+        f.tm1000ms컨트롤.Stop()
         f.fpAIS.RowCount = 10
         ProgramStart.SetField(f, "c거래처정보", New Collection)
         ProgramStart.SetField(f, "m_작업번호", 5501)
