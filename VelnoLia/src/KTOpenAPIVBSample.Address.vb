@@ -705,9 +705,9 @@ Partial Public Class KTOpenAPIVBSample
             Exit Sub
         End If
 
-        ' The caller is the selected item's text, held to the same 8-character minimum, so an item
-        ' such as 0212345 is refused.
-        strComp = comboSendCallNum.SelectedItem.ToString()
+        ' The caller is the selected item's text (empty with none selected), held to the same
+        ' 8-character minimum, so no selection or an item such as 0212345 is refused.
+        strComp = Convert.ToString(comboSendCallNum.SelectedItem)
         iDialLen = strComp.Length
         If iDialLen < 8 Then
             MessageBox.Show("발신번호 리스트에서 발신번호를 선택해 주세요.")
@@ -752,7 +752,7 @@ Partial Public Class KTOpenAPIVBSample
         End If
 
         ' The selected caller number gets the same 8-character check as in btnSendCTC_Click.
-        strComp = comboSendCallNum.SelectedItem.ToString()
+        strComp = Convert.ToString(comboSendCallNum.SelectedItem)
         iDialLen = strComp.Length
         If iDialLen < 8 Then
             MessageBox.Show("발신번호 리스트에서 발신번호를 선택해 주세요.")

@@ -27,9 +27,8 @@ Partial Public Class KTOpenAPIVBSample
         End If
 
         Dim DisplayNumber As String
-        ' An item must be selected, since SelectedItem is Nothing otherwise and ToString cannot be
-        ' called on it.
-        DisplayNumber = comboSendCallNum.SelectedItem.ToString
+        ' With no item selected the caller number is empty, and the service answers for it.
+        DisplayNumber = Convert.ToString(comboSendCallNum.SelectedItem)
 
         Dim iResult As Integer
 
@@ -73,7 +72,7 @@ Partial Public Class KTOpenAPIVBSample
         End If
 
         Dim DisplayNumber As String
-        DisplayNumber = comboSendCallNum.SelectedItem.ToString
+        DisplayNumber = Convert.ToString(comboSendCallNum.SelectedItem)
 
         Dim strCONDBID As String
         strCONDBID = textCONDBID.Text
@@ -348,7 +347,7 @@ Partial Public Class KTOpenAPIVBSample
         If (bLogin = False) Then Return
 
         Dim DisplayNumber As String
-        DisplayNumber = comboSMSCallNum.SelectedItem.ToString
+        DisplayNumber = Convert.ToString(comboSMSCallNum.SelectedItem)
 
         Dim SendNumber As String
         SendNumber = DisplayNumber
@@ -401,7 +400,7 @@ Partial Public Class KTOpenAPIVBSample
         If (bLogin = False) Then Return
 
         Dim DisplayNumber As String
-        DisplayNumber = comboSMSCallNum.SelectedItem.ToString
+        DisplayNumber = Convert.ToString(comboSMSCallNum.SelectedItem)
 
         Dim SendNumber As String
         SendNumber = DisplayNumber
@@ -444,7 +443,7 @@ Partial Public Class KTOpenAPIVBSample
         If (bLogin = False) Then Return
 
         Dim DisplayNumber As String
-        DisplayNumber = comboSMSCallNum.SelectedItem.ToString
+        DisplayNumber = Convert.ToString(comboSMSCallNum.SelectedItem)
 
         Dim SendNumber As String
         SendNumber = DisplayNumber
@@ -498,7 +497,7 @@ Partial Public Class KTOpenAPIVBSample
         If (bLogin = False) Then Return
 
         Dim DisplayNumber As String
-        DisplayNumber = comboSMSCallNum.SelectedItem.ToString
+        DisplayNumber = Convert.ToString(comboSMSCallNum.SelectedItem)
 
         Dim SendNumber As String
         SendNumber = DisplayNumber
