@@ -777,8 +777,8 @@ Friend Class MainStart
     End Sub
     ''' <summary>
     ''' Remaps ITEM2.ASKEY when ITEM has no row with ITGODDS at or above '900', val(itgoddscd) above
-    ''' 200 and ITLINENO 1. It reads the BGKP 코드 for 색인 1 to 100 into 임시, resets low keys to 0, then
-    ''' updates keys in fixed ranges to those codes.
+    ''' 200 and ITLINENO 1. It reads the BGKP 코드 for 색인 1 to 100 into 임시, resets keys 0 to 4 and the
+    ''' keys up to 400 that it does not remap to 0, then updates keys in fixed ranges to those codes.
     ''' </summary>
     Private Sub YEAR보건체크(ByVal a As OleDbConnection)
         Dim 임시() As Integer
@@ -797,9 +797,13 @@ Friend Class MainStart
                 cmd기생코드금지.CommandText = "UPDATE ITEM2 SET ASKEY = 0 WHERE ASKEY = " & i
                 cmd기생코드금지.ExecuteNonQuery()
             Next i
+            ' Keys 1 to 400 outside the ranges remapped below are cleared; the remapped ones are left
+            ' for those updates.
             For i = 1 To 400
-                cmd기생코드금지.CommandText = "UPDATE ITEM2 SET ASKEY = 0 WHERE ASKEY = " & STRZERO(i, 3)
-                cmd기생코드금지.ExecuteNonQuery()
+                If i > 80 And (i < 301 Or i > 303) And (i < 321 Or i > 335) And i <> 361 And i <> 381 Then
+                    cmd기생코드금지.CommandText = "UPDATE ITEM2 SET ASKEY = 0 WHERE ASKEY = " & STRZERO(i, 3)
+                    cmd기생코드금지.ExecuteNonQuery()
+                End If
             Next i
             For i = 1 To 80
                 cmd기생코드금지.CommandText = "UPDATE ITEM2 SET ASKEY =" & 임시(i) & " WHERE ASKEY = " & STRZERO(i, 3)
