@@ -524,7 +524,7 @@ As Boolean
 
                     With cmd
 
-                        .CommandText = "INSERT INTO SUB_SET (S_FWORK,SI_ID,S_REMARK,S_VIP,S_USETAG,S_CREAT,S_LUPDATE,S_IPADDR3) VALUES (" & 99 & ",'" & config.x코사마트필수품목(i) & "','" & sSql2 & "'," & DTOC4(config.x가상시계, False) & ")"
+                        .CommandText = "INSERT INTO SUB_SET (S_FWORK,SI_ID,S_REMARK,S_CREAT) VALUES (" & 99 & ",'" & config.x코사마트필수품목(i) & "','" & sSql2 & "','" & DTOC4(config.x가상시계, False) & "')"
 
                         .ExecuteNonQuery()
 
@@ -550,7 +550,7 @@ As Boolean
 
                     With cmd
 
-                        .CommandText = "INSERT INTO SUB_SET (S_FWORK,SI_ID,S_REMARK,S_VIP,S_USETAG,S_CREAT,S_LUPDATE,S_IPADDR3) VALUES (" & 99 & ",'" & config.x코사마트보증금품목(i) & "','" & sSql2 & "'," & DTOC4(config.x가상시계, False) & ")"
+                        .CommandText = "INSERT INTO SUB_SET (S_FWORK,SI_ID,S_REMARK,S_CREAT) VALUES (" & 99 & ",'" & config.x코사마트보증금품목(i) & "','" & sSql2 & "','" & DTOC4(config.x가상시계, False) & "')"
 
                         .ExecuteNonQuery()
 
