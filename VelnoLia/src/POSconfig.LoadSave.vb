@@ -38,9 +38,9 @@ Partial Public Class POSconfig
     End Sub
 
     Private Sub POSconfig_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim gubunStr As String
-        ' Stores "카드제외" when card payments are excluded from the cash drawer, otherwise "0".
-        cfg(gubunStr, StrIF(ck금전함카드결제제외.Checked, "카드제외", "0"))
+        Dim gubunStr As String = "금전함카드결제제외"
+        ' Stores "1" when card payments are excluded from the cash drawer, otherwise "0".
+        cfg(gubunStr, StrIF(ck금전함카드결제제외.Checked, "1", "0"))
     End Sub
 
     Private Sub POSconfig_Load(ByVal Sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -76,6 +76,7 @@ Partial Public Class POSconfig
 
         ' The box is ticked only when the stored number is 0. btSave_Click writes "0" for ticked
         ' and "1" for unticked, so the value round-trips.
+        gubunStr = "품목란부가세포함인쇄"
         ck품목란금액부가세포함인쇄.Checked = (cfg숫자(gubunStr, gubunDecimal, "") = 0)
 
         tbSujuName.Text = SetInfo.SujuName
@@ -89,6 +90,7 @@ Partial Public Class POSconfig
 
         ' Ticked only when the stored number equals 1. Any other value, including 0, leaves card
         ' payments counted by the drawer.
+        gubunStr = "금전함카드결제제외"
         ck금전함카드결제제외.Checked = BooIF((cfg숫자(gubunStr, gubunDecimal, "") = 1), True, False)
 
         UpDown수량허용자리수.Value = SetInfo.AutoNum
@@ -260,7 +262,7 @@ Partial Public Class POSconfig
 
 
     Private Sub btSave_Click(ByVal Sender As Object, ByVal e As System.EventArgs) Handles btSave.Click
-        Dim gubunStr As String
+        Dim gubunStr As String = "품목란부가세포함인쇄"
 
         ' All three checks return before any SetInfo property is written, so a refused save leaves
         ' every setting as it was.
