@@ -141,7 +141,7 @@ Public Class PaperOrder1510
         tb휴대폰.BackColor = tb상호.BackColor
 
 
-        lb입금액.BackColor = ColorTranslator.FromHtml("#CBCBZ3")
+        lb입금액.BackColor = ColorTranslator.FromHtml("#CBCBC3")
 
         cb겹.Text = "겹"
         cb라인.Text = "라인"
