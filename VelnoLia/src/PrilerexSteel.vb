@@ -174,10 +174,10 @@ Public Class PrilerexSteel
         End If
         tb가로로스.Text = SUBS(기억값, 5, 5).Trim
         tb세로로스.Text = SUBS(기억값, 10, 5).Trim
-        rdEA.Checked = BooIF(SUBS(기억값, 15, 1) = "EA", True, False) '클로징 함수에서 사용
+        rdEA.Checked = BooIF(SUBS(기억값, 15, 2) = "EA", True, False) '클로징 함수에서 사용
         If 철강종류 = 12 Then rdEA.Checked = True
         cb구조율계산법.DataSource = New String() {"thk * 0.87 + O * 0.78", "(O - t) * t * 0.74", "((thk * 0.87) + (OD * 0.78)) / 2"}
-        cb구조율계산법.SelectedIndex = drVAL(SUBS(기억값, 16, 1), True) '클로징 함수에서 사용
+        cb구조율계산법.SelectedIndex = drVAL(SUBS(기억값, 17, 1), True) '클로징 함수에서 사용
         ' With no BIGO3 from the caller, the width box gets the spec piece that suits the shape.
         ' Code 1 also fills the height box from the next piece.
         If BIGO3 = "" Then
