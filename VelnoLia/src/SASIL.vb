@@ -299,20 +299,24 @@ Public Class SASIL
         End If
 
         If ISORTFLD = "거래선코드" Then
-            ck소계.Checked = False
-            tb소계.Text = 0
+            Me.Invoke(New MethodInvoker(Sub()
+                                            ck소계.Checked = False
+                                            tb소계.Text = 0
+                                        End Sub))
             ISORTFLD = "거래선코드"
             ISJUMBUN2 = "가나다순"
             ISJUMBUN1 = util.STRT(ISJUMBUN1, ".", "거래선.")
         ElseIf ISORTFLD = "SELECT 본현장코드" Then
-            tb소계.Text = 0
+            Me.Invoke(New MethodInvoker(Sub() tb소계.Text = 0))
         End If
 
         '=> SET_FREE 모드에선 사원 선택 못하도록....
         If config.x사원고정 <> 0 And util.cfg숫자("사원고정", "0", "") = 0 Then
-            gb사원출력범위.Visible = False
-            ck미산출자료출력.Checked = False
-            ck미산출자료출력.Enabled = False
+            Me.Invoke(New MethodInvoker(Sub()
+                                            gb사원출력범위.Visible = False
+                                            ck미산출자료출력.Checked = False
+                                            ck미산출자료출력.Enabled = False
+                                        End Sub))
             If ISJUMBUN1 = "" Then
                 ISJUMBUN1 = "사원>0 AND 사원<=" & config.x사원고정
             Else
@@ -407,8 +411,10 @@ Public Class SASIL
         Try
             DA1.Fill(TB1)
         Catch EX As Exception
-            Me.Cursor = Cursors.Arrow
-            ProgMAKE(False)
+            Me.Invoke(New MethodInvoker(Sub()
+                                            Me.Cursor = Cursors.Arrow
+                                            ProgMAKE(False)
+                                        End Sub))
             MsgBox(EX.Message)
             Exit Sub
         End Try
@@ -422,8 +428,10 @@ Public Class SASIL
             Try
                 DA1.Fill(TB3)            ' 미매출
             Catch EX As Exception
-                ProgMAKE(False)
-                Me.Cursor = Cursors.Arrow
+                Me.Invoke(New MethodInvoker(Sub()
+                                                ProgMAKE(False)
+                                                Me.Cursor = Cursors.Arrow
+                                            End Sub))
                 MsgBox(EX.Message)
                 Exit Sub
             End Try
@@ -441,8 +449,10 @@ Public Class SASIL
             Try
                 DA1.Fill(TB4)
             Catch EX As Exception
-                ProgMAKE(False)
-                Me.Cursor = Cursors.Arrow
+                Me.Invoke(New MethodInvoker(Sub()
+                                                ProgMAKE(False)
+                                                Me.Cursor = Cursors.Arrow
+                                            End Sub))
                 MsgBox(EX.Message)
                 Exit Sub
             End Try
@@ -453,9 +463,9 @@ Public Class SASIL
         '----------------------------------------------------------------------
         ISCNT = TB1.Rows.Count * 2 + TB3.Rows.Count + TB4.Rows.Count
         GUGAN = util.MONTH(util.CTOD(util.YEAR4(ISDATE)))
-        PBar1.Maximum = ISCNT
+        Me.Invoke(New MethodInvoker(Sub() PBar1.Maximum = ISCNT))
         IpBarX = 0
-        Me.Cursor = Cursors.Arrow
+        Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Arrow))
         '
         irG미반환 = 0
         irG경비 = 0
@@ -489,7 +499,7 @@ Public Class SASIL
         Next
 
         If frmPRT.fpS.RowCount = 0 Then
-            ProgMAKE(False)
+            Me.Invoke(New MethodInvoker(Sub() ProgMAKE(False)))
             util.SIGN("현 내  역  없  음!!", 2)
             Exit Sub
         End If
@@ -622,7 +632,7 @@ Public Class SASIL
             MisuSujinGongsik(frmPRT)
         End If
         If frmPRT.fpS.RowCount = 0 Then
-            ProgMAKE(False)
+            Me.Invoke(New MethodInvoker(Sub() ProgMAKE(False)))
             util.SIGN("현 내  역  없  음!!", 2)
             Exit Sub
         End If
