@@ -256,7 +256,7 @@ Public Class SEL_CUST
             da.Fill(DTBASE2)
             DTBASE2.DefaultView.Sort = "cusau"
         Else
-            mSQL = "SELECT cusau, cusames,juktyun,imsday,okhk,okgm,jamt,duly FROM dju WHERE cusau" & FSTR & _
+            mSQL = "SELECT cusau, cusames, cusajuso, cusadamdang, cusatel, cusanumb,juktyun,imsday,okhk,okgm,jamt,duly FROM dju WHERE cusau" & FSTR & _
              " AND imssayo>=" & Val(tbKINDST.Text) & " AND imssayo<=" & Val(tbKINDEN.Text) & _
              " AND jubunclss<=4 AND mEXIST=1 ORDER BY " & CTESTR
             da = New OleDb.OleDbDataAdapter(mSQL, OleDbConn1)
