@@ -410,7 +410,7 @@ Partial Public Class SILSA
                     ' For a branch, a row that already has 재고월 updates the row found with it.
                     ' Otherwise, if a 제조번호 is present, the existing row for this product and
                     ' branch is looked up; it is updated if found, and a new row with product,
-                    ' branch code and count is inserted if not.
+                    ' branch code and count is inserted if not. A row with neither writes nothing.
                     If j1 > 0 Then
                         mysql.CommandText = "update jago" & cYY(j2) & " set 지점실사량 = " & n & " where 재고번호 = " & j1
                     ElseIf k <> "" Then
@@ -423,10 +423,12 @@ Partial Public Class SILSA
                         Else
                             mysql.CommandText = "insert into jago" & cYY(j2) & " (재고번호, 재고처, 지점실사량) values (" & j & ", " & drVAL(Me.lb거래처코드.Text, True) & ", " & n & ")"
                         End If
+                    Else
+                        mysql.CommandText = ""
                     End If
                 End If
                 Try
-                    mysql.ExecuteNonQuery()
+                    If mysql.CommandText <> "" Then mysql.ExecuteNonQuery()
                 Catch exc As Exception
                     MsgTxt = (exc.Message & " 가 발생되었습니다. 작업을 중단합니다.") : MsgBox(MsgTxt)
                 End Try
