@@ -302,9 +302,10 @@ Partial Public Class SMS_kt_New
             sWHERE = " and RECV_IDX = ?"
         End If
         ' XDB "2" reads SMSH_INIT_OUT; any other value reads SMSH_CONTINUE rows with SEND_REG=1.
-        ' Both sort by their index column, descending.
+        ' Both sort by their index column, descending. SMSH_INIT_OUT's customer, time and message
+        ' come under SMSH_CONTINUE's names, the ones the loop below reads.
         If config.XDB = "2" Then
-            strSql = "Select RECV_STRING,REG_TEL1_IDX,REG_TEL1,SEND_IDX,RECV_TIME,RECV_MESSAGE,SEND_COUNT,LAST_TIME" + vbCrLf
+            strSql = "Select RECV_STRING,REG_TEL1_IDX AS SEND_CUSTH,REG_TEL1,SEND_IDX,RECV_TIME AS SEND_TIME,RECV_MESSAGE AS SEND_MSG,SEND_COUNT,LAST_TIME" + vbCrLf
             strSql = strSql + " FROM SMSH_INIT_OUT" + vbCrLf
             strSql = strSql + " WHERE RECV_TIME  >='" & s조회시작일 & "' " + sWHERE
             strSql = strSql + " ORDER BY SMSH_INIT_OUT_IDX desc"
