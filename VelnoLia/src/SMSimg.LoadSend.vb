@@ -459,7 +459,13 @@ Partial Public Class SMSimg
             comm.CommandText = "SELECT LAST_INSERT_ID() from data1"
             n아이디 = comm.ExecuteScalar
 
-            comm.CommandText = "INSERT INTO msg_part(업무, auto, msgid, 데이콤아이디, 전화번호, 수신처메모) VALUES('파일전송',Now()," & n아이디
+            ' The SMS server's login id, the number and the recipient memo take the three last
+            ' columns, bound in place of the data1 parameters.
+            comm.CommandText = "INSERT INTO msg_part(업무, auto, msgid, 데이콤아이디, 전화번호, 수신처메모) VALUES('파일전송',Now()," & n아이디 & ",?,?,?)"
+            comm.Parameters.Clear()
+            comm.Parameters.AddWithValue("데이콤아이디", If(aSERVER아이디, ""))
+            comm.Parameters.AddWithValue("전화번호", c전화번호)
+            comm.Parameters.AddWithValue("수신처메모", c수신처메모)
             n페이지 = comm.ExecuteScalar
             ' The send counter is updated only for ordinary sends; if that update fails, -1 is
             ' returned and F송신 stops.
