@@ -75,9 +75,10 @@ Partial Public Class SMSimg
             '========================================
             sqlCnn.Open()
             Cm = sqlCnn.CreateCommand
-            Cm.CommandText = "SELECT max(CONCAT(연월, 한도)) FROM SMS테이블"
-            ' The scalar is converted to a date and becomes the inclusive upper bound of every
-            ' month loop below; a value CDate cannot convert ends in the Catch and returns False.
+            Cm.CommandText = "select getdate()"
+            ' The host's current time becomes the inclusive upper bound of every month loop below,
+            ' so the server clock decides the last month counted; a failure ends in the Catch and
+            ' returns False.
             d기준월 = CDate(Cm.ExecuteScalar())
             sqlCnn.Close()
 
