@@ -151,7 +151,8 @@ Public Class SMSlogin
                 Return False
             End If
 
-            Dim num As Integer = util.NullToNum(dr("sms로그인횟수")) - util.NullToNum(dr("sms로그인횟수"))
+            ' 3 tries are allowed (as bt변경_Click counts them); a password change sets sms로그인횟수 back to 0.
+            Dim num As Integer = 3 - util.NullToNum(dr("sms로그인횟수"))
             If num <= 0 Then
                 MsgBox("로그인 시도가 허용가능한 횟수를 초과하였습니다." + vbCr + vbCr + "현재 SMS로그인 남은 횟수 : " & num, MsgBoxStyle.OkOnly)
                 Return False
