@@ -253,7 +253,7 @@ Public Class SMSman
         Dim dt로그, dtHOST As DataTable
         Dim HOSTconn As New OleDb.OleDbConnection(HostConnStr)
         Dim LMSconn As OleDb.OleDbConnection
-        Dim k, l, m As Integer
+        Dim k, l, m, nSMS행수 As Integer
         Dim SMSconn As OleDb.OleDbConnection
         Dim SQL As String = ""
         da = New OleDb.OleDbDataAdapter(SQL, HOSTconn)
@@ -282,6 +282,8 @@ Public Class SMSman
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ERROR")
             Me.Cursor = Cursors.Arrow
         End Try
+        ' Rows from this index on come from the LMS log.
+        nSMS행수 = dt로그.Rows.Count
         LMSconn = New OleDb.OleDbConnection(LMSConnStr)
         If ck완료로그.Checked = True Then
             SQL = "" & dt1.Value.Year & util.STRZERO(dt1.Value.Month, 2) & "" & util.DTOC4(dt1.Value, False) & "" & util.DTOC4(dt2.Value, False) & ""
@@ -305,8 +307,10 @@ Public Class SMSman
                 fpS.RowCount = dt로그.Rows.Count
                 For k = 0 To dt로그.Rows.Count - 1
                     With dt로그.Rows(k)
-                        ' Each new row starts unchecked.
+                        ' Each new row starts unchecked. Its SEQ cell's Tag tells the delete
+                        ' whether the row came from the LMS log.
                         fpS.Cells(k, 0).Value = False
+                        fpS.Cells(k, m_fpUtil.pos("SEQ", True, True)).Tag = (k >= nSMS행수)
                         fpS.Cells(k, m_fpUtil.pos("", True, True)).Text = util.NullToStr(.Item(""))
                         fpS.Cells(k, m_fpUtil.pos("", True, True)).Text = util.NullToStr(.Item(""))
                         fpS.Cells(k, m_fpUtil.pos("", True, True)).Text = util.NullToStr(.Item(""))
@@ -421,8 +425,8 @@ Public Class SMSman
     End Sub
 
     ''' <summary>
-    ''' Deletes every checked row by its SEQ, using one open connection and one reused command, and
-    ''' then reloads the grid.
+    ''' Deletes every checked row by its SEQ, from the database of the log it came from (SMS or LMS),
+    ''' with one reused command, and then reloads the grid.
     ''' </summary>
     Private Sub bt_CLICK(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt삭제.Click
         Dim j As Integer
@@ -433,6 +437,7 @@ Public Class SMSman
         If MsgBox("선택된 데이터를 삭제하시겠습니까?", MsgBoxStyle.YesNo, "DELETE OK CHECK") = MsgBoxResult.No Then Exit Sub
         '/////////////////////////
         Dim SMSconn As New OleDb.OleDbConnection(SMSConnStr)
+        Dim LMSconn As New OleDb.OleDbConnection(LMSConnStr)
         SMSconn.Open()
         Try
         '/////////////////////////
@@ -446,6 +451,14 @@ Public Class SMSman
                 If fpS.Cells(j, 0).Value = True Then
                     Dim nSEQ As Integer = fpS.Cells(j, m_fpUtil.pos("SEQ", True, True)).Value
 
+                    ' A row from the LMS log is deleted from the LMS database, where its SEQ is
+                    ' that log's; that connection is opened at its first such row.
+                    If CBool(fpS.Cells(j, m_fpUtil.pos("SEQ", True, True)).Tag) Then
+                        If LMSconn.State <> ConnectionState.Open Then LMSconn.Open()
+                        command.Connection = LMSconn
+                    Else
+                        command.Connection = SMSconn
+                    End If
                     ' OleDb binds the ? placeholder by position, so the parameter's name does not
                     ' matter. The parameters are cleared before each row.
                     command.CommandText = "DELETE FROM HOST WHERE SEQ = ?"
@@ -456,9 +469,10 @@ Public Class SMSman
                 End If
             Next
         End If
-        ' The reload runs after the connection has closed, so the grid shows what remains.
+        ' The reload runs after the connections have closed, so the grid shows what remains.
         Finally
             SMSconn.Close()
+            LMSconn.Close()
         End Try
         '/////////////////////////
         Call F화면조회()
