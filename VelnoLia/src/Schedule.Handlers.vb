@@ -197,10 +197,15 @@ Partial Public Class Schedule
                 config.xID +
                 "', '" + tb비고.Text.Replace("'", "''") +
                 "', '" + 일시 +
-                "', '" + util.SPACE(2) + F링크ID() + 만기시까지 +
-                "', '" + 알람 +
-                "'  , " + CStr(cb반복주기.SelectedIndex) +
-                " )"
+                "', '" + util.SPACE(2) +
+                "', " + F링크ID() +
+                ", '" + 만기시까지 +
+                "', '" + DTOC4(dtEdit.Value, False) +
+                "', '" +
+                "', '" + getFontStr() +
+                "', " + CStr(cb반복주기.SelectedIndex) +
+                ", '" + 알람 +
+                "' )"
         Else
             OleDbCommand1.CommandText = "UPDATE 일정관리 SET" +
                 " 시간 = '" + 일시 +
