@@ -122,7 +122,7 @@ Partial Public Class TIOSHEET
     Private Function F_READ_JUN(ByVal conn As System.Data.OleDb.OleDbConnection) As Boolean
         Me.Cursor = Cursors.WaitCursor
         mJunNo = UpDownNO.Value
-        Dim s As String = "select * from IL91 where iljarq =[" & util.drLEFT(mDate, 2) & "]" & mDate & "[" & " and junno=" & mJunNo
+        Dim s As String = "select * from IL91 where iljarq ='" & mDate & "'" & " and junno=" & mJunNo
         Dim dt As DataTable
         Dim da As System.Data.OleDb.OleDbDataAdapter
         Dim n과세구분 As Integer
@@ -240,7 +240,7 @@ Partial Public Class TIOSHEET
             tb송장.Text = ""
             ' With MAINWORK "VANGO" no IL93 read happens, so the notes and invoice stay empty.
             If config.MAINWORK <> "VANGO" Then
-                s = "select * from IL93 where iljarq =" & util.YEAR4(mDate) & " and jeptype=" & CStr(InWorkKind) & " and junno=" & CStr(mJunNo) & " and cust=" & CStr(mCust)
+                s = "select * from IL93 where iljarq ='" & util.YEAR4(mDate) & "' and jeptype=" & CStr(InWorkKind) & " and junno=" & CStr(mJunNo) & " and cust=" & CStr(mCust)
                 da = New System.Data.OleDb.OleDbDataAdapter(s, conn)
                 dt = New DataTable
                 da.Fill(dt)
