@@ -308,9 +308,9 @@ Public Class Tio거래표
             tb광고2.Enabled = False
             tb광고3.Enabled = False
         End If
-        ' One text color for all three ad lines, taken from the 광고문자열1 setting with black as the
+        ' One text color for all three ad lines, taken from the 거래표KS색 setting with black as the
         ' fallback; bt공지123색상 writes the same key.
-        tb광고1.ForeColor = F컬러변환(cfgRead(縮.광고문자열1, "", ""), System.Drawing.Color.Black)
+        tb광고1.ForeColor = F컬러변환(cfgRead("거래표KS색", "", ""), System.Drawing.Color.Black)
         tb광고2.ForeColor = tb광고1.ForeColor
         tb광고3.ForeColor = tb광고1.ForeColor
 
@@ -640,13 +640,13 @@ Public Class Tio거래표
     End Sub
 
     ''' <summary>
-    ''' The dialog starts from the font stored in 광고문자열1, and any result other than Cancel saves the
+    ''' The dialog starts from the font stored in 거래표KS폰트, and any result other than Cancel saves the
     ''' new font string.
     ''' </summary>
     Private Sub bt공지123폰트_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt공지123폰트.Click
-        FontDlg.Font = F폰트객체생성(0, cfgRead(縮.광고문자열1, "", ""))
+        FontDlg.Font = F폰트객체생성(0, cfgRead("거래표KS폰트", "", ""))
         If FontDlg.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
-            cfg(縮.광고문자열1, F폰트문자열생성(FontDlg.Font))
+            cfg("거래표KS폰트", F폰트문자열생성(FontDlg.Font))
         End If
 
     End Sub
@@ -665,7 +665,7 @@ Public Class Tio거래표
         colordlg.FullOpen = True
         colordlg.AnyColor = True
         If colordlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            cfg(縮.광고문자열1, F컬러문자열생성(colordlg.Color))
+            cfg("거래표KS색", F컬러문자열생성(colordlg.Color))
             tb광고1.ForeColor = colordlg.Color
             tb광고2.ForeColor = tb광고1.ForeColor
             tb광고3.ForeColor = tb광고1.ForeColor
