@@ -186,6 +186,46 @@ Partial Public Class Tio전표찾기
                         rdr.Close()
                     End If
 
+                    ' Unlike the target query below, this one ignores sjatousa and selects every
+                    ' row for this slip whose sjazrlchulno is set.
+                    Me.da전표 = New OleDb.OleDbDataAdapter( _
+                                                     "select sjazrlchulno From TIOSUBPORT" & util.drLEFT(str접수, 2) & _
+                                                    " WHere sjazrljup=?" & _
+                                                    " And sjazrljuno=" & 순번.ToString & _
+                                                    " And sjatously=" & 상대전표.ToString & _
+                                                    " And sjazrlchulno Is Not Null", _
+                                                    ParamConn)
+                    Me.da전표.SelectCommand.Parameters.AddWithValue("?", str접수)
+                    dt = New DataTable
+                    Me.da전표.Fill(dt)
+
+                    '접수의뢰구간 위치 찾기
+                    sjazrlchulno = ""
+                    If dt.Rows.Count > 0 Then
+                        For 줄 As Integer = 0 To dt.Rows.Count - 1
+                            ' The first element that util.drSPLIT returns on "|", trimmed, is
+                            ' the key looked up in TIOREQCHECK.
+                            sjazrlchulno = util.drSPLIT(CStr(dt.Rows(줄).Item(0)), "|", 2, 1000)(0).Trim
+
+                            Fcmd.CommandText = "Select sjazrljunup From TIOREQCHECK Where sjazrljupo=?"
+                            Fcmd.Parameters.Clear()
+                            Fcmd.Parameters.AddWithValue("?", sjazrlchulno)
+
+                            rdr = Fcmd.ExecuteReader
+
+                            ' A match stops the batch before any update for this slip has
+                            ' run.
+                            If rdr.Read = True Then
+                                rdr.Close()
+                                MsgBox("[국선의뢰구간]에 미처리된 작업이 있습니다. " & vbCr & _
+                                       "처리후 조작가능 합니다.", MsgBoxStyle.Critical, "접수번호 : " & 순번 & " / " & sjazrlchulno)
+                                Exit Sub
+                            Else
+                                rdr.Close()
+                            End If
+                        Next
+                    End If
+
                     ' These are reset for each slip so that values from the previous row do
                     ' not carry over.
                     sjazrljunup = ""
@@ -239,46 +279,6 @@ Partial Public Class Tio전표찾기
 
                         처리건수 = 처리건수 + Fcmd.ExecuteNonQuery
                     Next
-
-                    ' Unlike the query above, this one ignores sjatousa and selects every row
-                    ' for this slip whose sjazrlchulno is set.
-                    Me.da전표 = New OleDb.OleDbDataAdapter( _
-                                                     "select sjazrlchulno From TIOSUBPORT" & util.drLEFT(str접수, 2) & _
-                                                    " WHere sjazrljup=?" & _
-                                                    " And sjazrljuno=" & 순번.ToString & _
-                                                    " And sjatously=" & 상대전표.ToString & _
-                                                    " And sjazrlchulno Is Not Null", _
-                                                    ParamConn)
-                    Me.da전표.SelectCommand.Parameters.AddWithValue("?", str접수)
-                    dt = New DataTable
-                    Me.da전표.Fill(dt)
-
-                    '접수의뢰구간 위치 찾기
-                    sjazrlchulno = ""
-                    If dt.Rows.Count > 0 Then
-                        For 줄 As Integer = 0 To dt.Rows.Count - 1
-                            ' The first element that util.drSPLIT returns on "|", trimmed, is
-                            ' the key looked up in TIOREQCHECK.
-                            sjazrlchulno = util.drSPLIT(CStr(dt.Rows(줄).Item(0)), "|", 2, 1000)(0).Trim
-
-                            Fcmd.CommandText = "Select sjazrljunup From TIOREQCHECK Where sjazrljupo=?"
-                            Fcmd.Parameters.Clear()
-                            Fcmd.Parameters.AddWithValue("?", sjazrlchulno)
-
-                            rdr = Fcmd.ExecuteReader
-
-                            ' A match stops the batch even though the TIOSHEETSUB updates in
-                            ' the loop above have already run for this slip.
-                            If rdr.Read = True Then
-                                rdr.Close()
-                                MsgBox("[국선의뢰구간]에 미처리된 작업이 있습니다. " & vbCr & _
-                                       "처리후 조작가능 합니다.", MsgBoxStyle.Critical, "접수번호 : " & 순번 & " / " & sjazrlchulno)
-                                Exit Sub
-                            Else
-                                rdr.Close()
-                            End If
-                        Next
-                    End If
 
                     '진행모뎀에만 접수 기록
                     Fcmd.CommandText = "UPDATE TIOSUBPORT" & util.drLEFT(str접수, 2) & _
