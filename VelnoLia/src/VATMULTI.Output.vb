@@ -114,11 +114,11 @@ Partial Public Class VATMULTI
                     Dim arEMAIL() As String
                     arEMAIL = Split(sEMAIL, ";")
                     ' Growing the split array to six elements means arEMAIL(3) exists even when
-                    ' the cell holds fewer than four addresses. For example, "a@x;b@y" yields an
-                    ' empty fourth element, which is then tested.
+                    ' the cell holds fewer than four addresses. For example, "a@x;b@y" yields a
+                    ' fourth element of Nothing, which is then tested as empty text.
                     ReDim Preserve arEMAIL(5)
-                    If (util.EmailAddressCheck(arEMAIL(3), False) = False) Then
-                        If MsgBox("공급받는자 이메일 주소가 아닙니다. 행 " & CStr(i + 1) & "   계속 진행하시겠습니까?", MsgBoxStyle.YesNo, "이메일주소체크") = MsgBoxResult.Yes Then
+                    If (util.EmailAddressCheck(arEMAIL(3) & "", False) = False) Then
+                        If MsgBox("공급받는자 이메일 주소가 아닙니다. 행 " & CStr(i + 1) & "   계속 진행하시겠습니까?", MsgBoxStyle.YesNo, "이메일주소체크") = MsgBoxResult.No Then
                             dbCon.Close()
                             Exit Sub
                         End If
