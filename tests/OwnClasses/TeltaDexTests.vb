@@ -35,15 +35,6 @@ Public Class TeltaDexTests
         End Try
     End Sub
 
-    ''' <summary>One grid row with the columns pos looks up (the screens' Load defines them from settings this run lacks).</summary>
-    Private Shared Function Columns(ByVal fp As FarPoint.Win.Spread.FpSpread, ByVal ParamArray names() As String) As fp유틸
-        Dim fl(names.Length - 1, 2) As String
-        For i = 0 To names.Length - 1 : fl(i, 0) = names(i) : fl(i, 1) = "" : fl(i, 2) = "" : Next
-        fp.Sheets(0).ColumnCount = names.Length
-        fp.Sheets(0).RowCount = 1
-        Return New fp유틸(fp) With {.spFIELD = fl}
-    End Function
-
     ''' <summary>
     ''' J_CustTeltaDex's expense slip (경비전표저장) writes the ticked row as one line of the year's SALBUNSD table, each
     ''' value in its own column, and stamps the row's SALBUN record with the slip number.
@@ -56,7 +47,7 @@ Public Class TeltaDexTests
         ProgramStart.Run(db, "INSERT INTO SALBUN VALUES (1, 501, '91010100', 0, '')")
         Dim f As New J_CustTeltaDex
         Try
-            ProgramStart.SetField(f, "mfp유틸", Columns(f.fp, "#STACKER", "#NAM", "#사이즈", "#B", "#NUM", "#POSULL"))
+            ProgramStart.SetField(f, "mfp유틸", ProgramStart.Columns(f.fp, 1, "#STACKER", "#NAM", "#사이즈", "#B", "#NUM", "#POSULL"))
             f.fpS.Cells(0, 0).Text = "501" : f.fpS.Cells(0, 1).Text = "사무용품" : f.fpS.Cells(0, 3).Text = "X-91010100"
             f.lb거래처코드.Text = "7" : f.lb품목코드.Text = "3" : ProgramStart.SetField(f, "mOrder번호", "5")
             CType(f.GetType().GetProperty("lb사원코드1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Label).Text = "5"
@@ -86,7 +77,7 @@ Public Class TeltaDexTests
         ProgramStart.Run(db, "INSERT INTO 외래접수 VALUES ('R-100', '홍길동', 930, '1400')")
         Dim f As New J_CustTeltaDex1906
         Try
-            Dim cols = Columns(f.fp, "거래처코드", "ERP차변명", "환자명", "수령시간", "예약번호", "약수령시간", "다음약수령시간")
+            Dim cols = ProgramStart.Columns(f.fp, 1, "거래처코드", "ERP차변명", "환자명", "수령시간", "예약번호", "약수령시간", "다음약수령시간")
             ProgramStart.SetField(f, "aapd", cols) : ProgramStart.SetField(f, "mfpH", cols)
             f.fpS.Cells(0, 0).Text = "C01" : f.fpS.Cells(0, 2).Text = "홍길동" : f.fpS.Cells(0, 4).Text = "R-100"
             ProgramStart.SetField(f, "변경", True)

@@ -159,6 +159,15 @@ Friend Module ProgramStart
         Return cn
     End Function
 
+    ''' <summary>A grid of the given rows with the columns pos looks up (the screens' Load defines them from settings a run lacks).</summary>
+    Friend Function Columns(ByVal fp As FarPoint.Win.Spread.FpSpread, ByVal rows As Integer, ByVal ParamArray names() As String) As fp유틸
+        Dim fl(names.Length - 1, 2) As String
+        For i = 0 To names.Length - 1 : fl(i, 0) = names(i) : fl(i, 1) = "" : fl(i, 2) = "" : Next
+        fp.Sheets(0).ColumnCount = names.Length
+        fp.Sheets(0).RowCount = rows
+        Return New fp유틸(fp) With {.spFIELD = fl}
+    End Function
+
     ''' <summary>The tables the setup makes in a new local database, each from its DBCreate template.</summary>
     Friend ReadOnly SetupTables() As String = {"COMMANDER", "MEMOS", "USERSINI", "USERS", "ITEM", "PARTCODE", "GURAE", "SA", "sqMEMBER", "POST", "WOL91", "HAL", "GTIT", "PRICE", "VAT", "BALJU", "SUJU", "FAX", "SERIAL", "PART", "EM", "ILHIS", "JUNPO", "MISUSTAT", "USENET", "PASS", "JIMOK", "sqGEJONG", "sqCFGSV", "ITSUB", "ITSUB2", "SAPAY2", "ACC05", "SA05", "MISU05", "IL05", "SILSA", "IT05", "IT05001", "ITN05", "CID", "SCHEDULE", "VATITEM", "CARD", "BANK", "ITSUB3"}
 
