@@ -18,9 +18,7 @@ Public Class WebLookupAndVatTests
     ''' </summary>
     Private Function 두줄선택(ByVal 이메일 As String) As VATMULTI
         Dim f As New VATMULTI
-        Dim columns As New fp유틸(f.Fp) With {.spFIELD = New String(,) {{"선택", "", ""}, {"공급", "", ""}, {"세", "", ""}, {"계", "", ""}, {"작성일자", "", ""}, {"이메일", "", ""}}}
-        ProgramStart.SetField(f, "fpu", columns)
-        f.FpS.ColumnCount = 6 : f.FpS.RowCount = 2
+        ProgramStart.SetField(f, "fpu", ProgramStart.Columns(f.Fp, 2, "선택", "공급", "세", "계", "작성일자", "이메일"))
         For Each c In {(0, config.x서버시계, 이메일), (1, config.x서버시계.AddDays(1), "")}
             f.FpS.Cells(c.Item1, 0).Value = True
             f.FpS.Cells(c.Item1, 1).Text = "1000"
